@@ -1,0 +1,6 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class EcosunXmlExportImportForm
+    Inherits ObneDor.Fw.Win.bXtraForm
+
+End Class
+End Namespace

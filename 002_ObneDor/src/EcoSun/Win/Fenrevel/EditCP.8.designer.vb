@@ -1,0 +1,72 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class EditCP
+    Inherits EditDokladExterny
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BTextEditCisloFA As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BDateEditDatUctPln As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BLookUpTypDokladu As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BSearchLookUpEditOrganizacia As ObneDor.Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents GridView5 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BGridLookUpEditFaktAdresa As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BDateEditDatumPlatnosti As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BTextEditCelkom As ObneDor.Fw.Win.bCalcEditBold
+    Friend WithEvents BTextEditZaklad As ObneDor.Fw.Win.bCalcEditBold
+    Friend WithEvents LayoutZaklad As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutCelkom As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditCMCelkom As ObneDor.Fw.Win.bCalcEditBold
+    Friend WithEvents BTextEditCMZaklad As ObneDor.Fw.Win.bCalcEditBold
+    Friend WithEvents LayoutCMZaklad As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutCMCelkom As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditMena As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpEditXpcHS As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BTextEditVlICDPH As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLookUpEditVlBankovyUcet As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditZakazka As ObneDor.EcoSun.Win.Fenrevel.bSearchLookUpEditLinqPripad
+    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlGroupVycislenie As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem6 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BLookUpEditICDPH As ObneDor.EcoSun.Win.Fenrevel.bLookUpEditICDPH
+    Friend WithEvents BTextEditCOP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents bCheckButtonZadavatVMene As ObneDor.Fw.Win.bCheckButton
+    Friend WithEvents BTextEditDodaciePodmienky As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents ButtonEditKurz As ObneDor.EcoSun.Win.Fenrevel.bButtonEditKurz
+    Friend WithEvents BXtraTabControlCP As ObneDor.Fw.Win.bXtraTabControl
+    Friend WithEvents BXtraTabPolozky As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BXtraTabSumar As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BXtraTabDPH As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BXtraTabPoznamka As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BXtraTabPrilohy As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BXtraTabDalsie As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BXtraTabTexty As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutKS2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutKS As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditICO As ObneDor.Fw.Win.bButtonEdit
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroupCenovaPonuka As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutDátu As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutSplatnost As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutOrganizacia As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutFakturacnaAdresa As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutTyp As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutMena As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem12 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem11 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutVlBankovyUcet As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutICDPH As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutHS As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutZakazka As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutKS1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem9 As ObneDor.Fw.Win.bEmptySpaceItem
+End Class
+End Namespace

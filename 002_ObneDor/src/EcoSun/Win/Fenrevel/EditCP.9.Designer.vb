@@ -1,0 +1,74 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class EditCP
+    Inherits EditDokladExterny
+
+    Friend WithEvents EmptySpaceItem10 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem13 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem15 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlGroup2 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem23 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents SplitterItemPolozky As ObneDor.Fw.Win.bSplitterItem
+    Friend WithEvents BCheckEditKatalog As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents ZKatalógu As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BImageComboDphVypocet As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem17 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BLookUpEditStav As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem19 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BTextEdit1CisloCD As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BGridLookUpEditXnoAdresaDorucenia As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutAdresaDorucenia As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditDoprava As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutDoprava As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem4 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem16 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLabelControlMarza As ObneDor.Fw.Win.bLabelControl
+    Friend WithEvents BLayoutControlItemMarza As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem20 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BTextEditCisloObj As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem21 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLookUpEditZodpovedny As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem14 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BTextEditOdberZlava As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlItemOdberZlava As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents UPanelKontaktnaOsoba As uPanelDokladOsoba
+    Friend WithEvents BLayoutKontaktnaOsoba As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditKat1 As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem13 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BEmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem22 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BCalcEditPlocha As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BLayoutControlItemPlocha As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BEmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BCalcEditPrenajomCena As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditSpecialnaCena As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTextEditPrenajomCenaNazov As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditSpecialnaCenaNazov As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPopis As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlItemPopis As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItemSpecialnaCenaNazov As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItemPrenajomCenaNazov As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItemSpecialnaCena As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItemPrenajomCena As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditZadatVelicinyManualne As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItemZadavatVelicinyManualne As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlGroup2 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BXtraTabPageParametre As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BCalcEditSucet As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditSluzby As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditNakupZariadenia As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BEmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BLayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem18 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+End Class
+End Namespace

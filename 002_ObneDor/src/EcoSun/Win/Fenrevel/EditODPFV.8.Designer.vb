@@ -1,0 +1,71 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class EditODPFV
+    Inherits ObneDor.EcoSun.Win.Fenrevel.EditDokladExterny
+
+    Friend WithEvents LayoutOrganizacia As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutSplatnost As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutZakazka As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem24 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutTyp As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutDoprava As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutFakturacnaAdresa As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutVlBankovyUcet As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutHS As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutUcetFA As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem8 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem9 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutAdresaDorucenia As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem11 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem12 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutICDPH As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem10 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem13 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem14 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem15 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem16 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlGroup2 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItemxPF As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutDL As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemCOBJ As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutMena As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutFA As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem23 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem9 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BImageComboDphVypocet As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem7 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem17 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BCheckEditPriznak2 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditPriznak1 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItemPriznak1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemPriznak2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents SplitterItemPolozky As ObneDor.Fw.Win.bSplitterItem
+    Friend WithEvents BarButtonItemZaloha As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BSearchLookPrevadzka As ObneDor.Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents GridView6 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditZalohaPercento As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditZaloha As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditStav As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItemStavOD As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditZodpovedny As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpEditVytvorilOBJ As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem10 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemZodpovedny As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem22 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BTextEditVS As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLabelControlMarza As ObneDor.Fw.Win.bLabelControl
+    Friend WithEvents BLayoutControlItemMarza As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem21 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BarButtonItemGenerDL As DevExpress.XtraBars.BarButtonItem
+End Class
+End Namespace

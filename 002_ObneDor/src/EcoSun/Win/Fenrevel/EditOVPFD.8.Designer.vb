@@ -1,0 +1,6 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class EditOVPFD
+    Inherits EditDokladExterny
+
+End Class
+End Namespace

@@ -1,0 +1,6 @@
+Namespace EcoSun.Win.Fenrevel
+    Partial Class EditPDFD
+        Inherits EditDokladExterny
+
+    End Class
+End Namespace

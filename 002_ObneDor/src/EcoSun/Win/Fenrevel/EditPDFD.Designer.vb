@@ -1,0 +1,109 @@
+Namespace EcoSun.Win.Fenrevel
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class EditPDFD
+    Inherits ObneDor.EcoSun.Win.Fenrevel.EditDokladExterny
+
+    'Required by the Component Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BTextEditCisloFA As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BDateEditDatumV As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDatDanPln As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDatUctPln As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BLookUpTypDokladu As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BSearchLookUpEditOrganizacia As ObneDor.Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents GridView5 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BDateEdit3 As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BCheckEditDobropis As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLookUpEditICDPH As ObneDor.EcoSun.Win.Fenrevel.bLookUpEditICDPH
+    Friend WithEvents BTextEditVlICDPH As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem22 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditCOP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLookUpEditXpcHS As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BSearchLookUpEditZakazka As ObneDor.EcoSun.Win.Fenrevel.bSearchLookUpEditLinqPripad
+    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BLookUpEditBankovyUcet As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents BLookUpEditUcetFA As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpEditMena As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BTextEditZaklad As ObneDor.Fw.Win.bCalcEditBold
+    Friend WithEvents BTextEditCelkom As ObneDor.Fw.Win.bCalcEditBold
+    Friend WithEvents BTextEditCMZaklad As ObneDor.Fw.Win.bCalcEditBold
+    Friend WithEvents BTextEditCMCelkom As ObneDor.Fw.Win.bCalcEditBold
+    Friend WithEvents BLookUpEditVytvoril As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpEditZodpovedny As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BSearchLookUpPartner As ObneDor.Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents BSearchLookUpEditXno1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BTextEditKV As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents ButtonEditKurz As ObneDor.EcoSun.Win.Fenrevel.bButtonEditKurz
+    Friend WithEvents BTextEditPopis As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents XtraTabControl1 As ObneDor.Fw.Win.bXtraTabControl
+    Friend WithEvents TabPagePolozky As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPageSumarDph As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPageDPH As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPagePoznamka As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPagePrilohy As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPageTexty As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPageObjednavky As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BXtraTabPageUhrady As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BImageComboDphVypocet As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BTextEditVS As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents TabPageKontacia As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BTextEditICO As ObneDor.Fw.Win.bButtonEdit
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroupPDFP As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem24 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem25 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem26 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayCtrlTypDokladu As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem29 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem42 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem20 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem27 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem21 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroup9 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem35 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem36 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem37 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem41 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem23 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem9 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem10 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem11 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem12 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem13 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem32 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem33 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutCMZaklad As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutCMCelkom As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem43 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem6 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlGroup2 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents SplitterItemPolozky As ObneDor.Fw.Win.bSplitterItem
+    Friend WithEvents EmptySpaceItem7 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents SimpleLabelItem1 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BDateEditDphVykaz As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BLayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BDateEditDphKV As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BLayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem8 As DevExpress.XtraLayout.EmptySpaceItem
+
+End Class
+End Namespace

@@ -1,0 +1,72 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class EditPE
+    Inherits ObneDor.EcoSun.Win.Fenrevel.EditDokladExterny
+
+    Friend WithEvents EmptySpaceItem16 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem11 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem14 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem17 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem6 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem7 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem15 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BCheckEditFiltKartLenZaDodavatela As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem18 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents SplitterItemPolozky As ObneDor.Fw.Win.bSplitterItem
+    Friend WithEvents LayoutControlGroupIntrastat As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLookUpEditXpcDopravaIntrastat As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditClenskyStat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem19 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLookUpEditXpcIntraDruhObchodu As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditXpcIntraDodacie As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpEditXpcIntraRegion As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditXpcKrajinaPovodu As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem22 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem21 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem20 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLookUpEditVP As ObneDor.Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents layVP As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem25 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents SimpleLabelItem1 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BDateEditDphVykaz As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BLayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BDateEditDphKV As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BLayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpEditVytvorilFA As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BGridLookUpEditDodaciaAdresa As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlItem34 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BCheckEditIntrastatNezaradit As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlIintrastatNezaradit As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents TabPageSarze As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPagePozicie As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BTextEditIntrastatObdobie As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlItemIntrastatObdobie As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditXpcClenskyStatEU As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLayoutControlItemClenskyStatEU As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditKonstantnySymbol As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlItemKonstantnySymbol As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditSpecifickySymbol As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlItemSpecifickySymbol As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BEmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BImageComboBoxEditFormaUhrady As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents layFormaUhrady As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditNeponukatVPrikazochNaUhradu As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents layNeponukatVPrikazochNaUhradu As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BDateEditDatumNadobudnutia As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BLayoutControlItemDatumNadobudnutia As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditPercentoSkonta As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BLayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditPriUhradeXDni As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BLayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+End Class
+End Namespace

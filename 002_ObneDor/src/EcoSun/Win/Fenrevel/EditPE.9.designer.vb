@@ -1,0 +1,77 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class EditPE
+    Inherits ObneDor.EcoSun.Win.Fenrevel.EditDokladExterny
+
+    Friend WithEvents TabPageON As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPageDPH As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPagePoznamka As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPagePrilohy As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPageTexty As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPageObjednavky As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents LayoutControlItem18 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditDph68D As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BXtraTabPageUhrady As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BImageComboDphVypocet As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BImageComboBoxEdit1 As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents TabPageKontaciaFA As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPageKontaciaSkl As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BDateEditDatumP As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BTextEditVS_DL As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlGroup2 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup7 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItemKat1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemKat2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemKat3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemKat4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemKat5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemKat6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem21 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem26 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayCtrlTypDokladu As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem19 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem14 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutZakazka As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem10 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemCisloFa As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemCisloD As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem29 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem42 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem30 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem20 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem31 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem17 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem27 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem24 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem16 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroup9 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem35 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem36 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem41 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem23 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem37 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem10 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BGridLookUpEditFaktAdresa As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlItem25 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem8 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BTextEditICO As ObneDor.Fw.Win.bButtonEdit
+    Friend WithEvents LayoutControlItem28 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem9 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem12 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem13 As ObneDor.Fw.Win.bEmptySpaceItem
+End Class
+End Namespace

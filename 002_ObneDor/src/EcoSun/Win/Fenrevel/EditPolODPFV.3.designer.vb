@@ -1,0 +1,6 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class EditPolODPFV
+    Inherits EditPol
+
+End Class
+End Namespace

@@ -1,0 +1,6 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Public Class EditShopPredajKlasik
+    Inherits EditShopPredaj
+
+End Class
+End Namespace

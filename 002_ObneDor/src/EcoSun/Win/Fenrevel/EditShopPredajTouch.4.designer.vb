@@ -1,0 +1,6 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class EditShopPredajTouch
+    Inherits EditShopPredaj
+
+End Class
+End Namespace

@@ -1,0 +1,73 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class EditVE
+    Inherits EditDokladExterny
+
+    Friend WithEvents BSimpleButtonObjednavky As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BarButtonItemRozvozy As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents XtraTabControl1 As ObneDor.Fw.Win.bXtraTabControl
+    Friend WithEvents TabPagePolozky As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPageSumarDphZlavy As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents LayoutControlItem35 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents TabPageDPH As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPageKontaciaFA As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPagePoznamka As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPagePrilohy As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPageTexty As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents TabPageObjednavky As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents LayoutControlItem20 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem16 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem19 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem18 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents ButtonEditKurz As bButtonEditKurz
+    Friend WithEvents BTextEditPopis As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCheckEditDph68D As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutKS1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutKS As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BXtraTabPageUhrady As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BImageComboDphVypocet As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents TabPageKontaciaSkl As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BImageComboBoxEditFormaUhrady As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BLabelControl2 As ObneDor.Fw.Win.bLabelControl
+    Friend WithEvents BLabelControl1 As ObneDor.Fw.Win.bLabelControl
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroupDalsi As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutKS2 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem7 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem4 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem3 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem13 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem26 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem27 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem28 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem30 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem31 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem29 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroupOdberatel As Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutDatumVystavenia As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutDátu As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutDanovePlnenia As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutOrganizacia As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutDoprava As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutTyp As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutICDPH As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutZakazka As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutFakturacnaAdresa As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutFA As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemCisloFA As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutVlBankovyUcet As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutDL As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemCisloDL As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutMena As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem2 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutSplatnost As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemFormaUhrady As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutHS As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutUcetFA As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem8 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem9 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem7 As Fw.Win.bEmptySpaceItem
+End Class
+End Namespace

@@ -1,0 +1,6 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class EditWebObchod
+    Inherits Fw.Win._frmEditDetail
+
+End Class
+End Namespace

@@ -1,0 +1,69 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class FormGenerovanieUctDavkyFenrevel
+    Inherits ObneDor.Fw.Win.bXtraFormParam
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents BRadioGroupRozsah As ObneDor.Fw.Win.bRadioGroup
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BSimpleButtonPredkont As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonKoniec As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem11 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BRadioGroupFA As ObneDor.Fw.Win.bRadioGroup
+    Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditFV As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditFD As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BDateEditOd As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDo As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents LayoutControlItemDateOd As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemDateDo As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents bLookUpEditObdobie As ObneDor.Fw.Win.bLookUpEdit
+    Friend WithEvents LayoutControlItemObdobie As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlGroupDokl As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem7 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents lblPomlckaDatumy As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BSimpleButtonKontrola As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BRadioGroupDPH As ObneDor.Fw.Win.bRadioGroup
+    Friend WithEvents BLookUpEditObdDph As ObneDor.Fw.Win.bLookUpEdit
+    Friend WithEvents LayoutControlGroupDokl1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem9 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem12 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItemObdobie1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem14 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem15 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BLookUpEditRokDph As ObneDor.Fw.Win.bLookUpEdit
+    Friend WithEvents LayoutControlItemObdobie2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents grpZaokruhlenie As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BRadioGroupZaokRozdiely As ObneDor.Fw.Win.bRadioGroup
+    Friend WithEvents LayoutControlItem9 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditRozdUcetVyst As ObneDor.Fw.Win.bLookUpEdit
+    Friend WithEvents LayoutControlItemObdobie3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditRozdUcetPrij As ObneDor.Fw.Win.bLookUpEdit
+    Friend WithEvents LayoutControlItemObdobie4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BCheckEditPDFV As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditPDFD As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem10 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditOprPolFA As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents SimpleSeparator1 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents BDateEditHromDokl As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents layDatumHromadny As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditUhrFV As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditUhrFD As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem14 As ObneDor.Fw.Win.bLayoutControlItem
+End Class
+End Namespace

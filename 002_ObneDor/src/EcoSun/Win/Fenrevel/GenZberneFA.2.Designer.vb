@@ -1,0 +1,69 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class GenZberneFA
+    Inherits ObneDor.Fw.Win.bXtraForm
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BCheckEditgroupByHS As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents UPanelGridDoklady As uPanelGridZberneDoklady
+    Friend WithEvents BSearchLookUpEditLinqHS As ObneDor.Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents BSearchLookUpEditLinq4View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditLinqKodMeny As ObneDor.Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents BSearchLookUpEditLinq3View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditLinqTypZber As ObneDor.Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents BSearchLookUpEditLinq1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BDateEditDatUP As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BSimpleButtonZrus As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonGeneruj As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlGroupVyber As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItemPodlaHS As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroupParametre As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItemTypFA As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemMena As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemHS As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemDatUctPlnenie As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem16 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem17 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BSimpleButton1 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem19 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BSimpleButton3 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButton2 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem20 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem9 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem4 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem7 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem10 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem14 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem16 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem17 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BSimpleButtonPrijemca As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem8 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents SplitterItem1 As DevExpress.XtraLayout.SplitterItem
+    Friend WithEvents BImageComboBoxEditTriedeniePoloziek As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BLayoutControlItemTriedeniePoloziek As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BImageComboBoxEditTriedenieDokladov As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BLayoutControlItemTriedenieDokladov As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditInfoPolozkaSuma As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItemInfoPolozkaSuma As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BDateEditDatV As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDatDP As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents LayoutControlItemDatDanPlnenie As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemDatVystavenia As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditKV As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BTextEditVS As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem6 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BDateEditDatumSplatnosti As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BEmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem6 As ObneDor.Fw.Win.bEmptySpaceItem
+End Class
+End Namespace

@@ -1,0 +1,107 @@
+Imports ObneDor.Fw.Win
+
+Namespace EcoSun.Win.Fenrevel
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class GridPocitace
+    Inherits bXtraFormEcoSun
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridPocitace))
+        Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
+        Me.UPanelGridPocitace = New ObneDor.Fw.Win.uPanelGrid()
+        Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
+        Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
+        CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BLayoutControl1.SuspendLayout()
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BLayoutControl1
+        '
+        Me.BLayoutControl1.Controls.Add(Me.UPanelGridPocitace)
+        resources.ApplyResources(Me.BLayoutControl1, "BLayoutControl1")
+        Me.BLayoutControl1.Name = "BLayoutControl1"
+        Me.BLayoutControl1.OptionsCustomizationForm.DesignTimeCustomizationFormPositionAndSize = New System.Drawing.Rectangle(627, 297, 250, 350)
+        Me.BLayoutControl1.OptionsFocus.AllowFocusGroups = False
+        Me.BLayoutControl1.OptionsView.UseSkinIndents = False
+        Me.BLayoutControl1.Root = Me.LayoutControlGroup1
+        '
+        'UPanelGridPocitace
+        '
+        Me.UPanelGridPocitace.AktivnyRowGriduOID = New System.Guid("00000000-0000-0000-0000-000000000000")
+        Me.UPanelGridPocitace.DataSource = Nothing
+        resources.ApplyResources(Me.UPanelGridPocitace, "UPanelGridPocitace")
+        Me.UPanelGridPocitace.Name = "UPanelGridPocitace"
+        Me.UPanelGridPocitace.NazovPracovnehoPrvku = Nothing
+        Me.UPanelGridPocitace.NechcemNacitavatPohlady = False
+        Me.UPanelGridPocitace.NechcemSpravuFiltrov = False
+        Me.UPanelGridPocitace.NotSaveRestore = False
+        Me.UPanelGridPocitace.oAplikaciaData = Nothing
+        Me.UPanelGridPocitace.oAplikaciaWin = Nothing
+        Me.UPanelGridPocitace.PivotForm = Nothing
+        Me.UPanelGridPocitace.PovolDragDropNaPaneli = False
+        Me.UPanelGridPocitace.RiadkovaEditacia = False
+        Me.UPanelGridPocitace.RokVisible = False
+        Me.UPanelGridPocitace.SchovavatTooBar = False
+        Me.UPanelGridPocitace.SchovavatZalozku = False
+        Me.UPanelGridPocitace.Uow = Nothing
+        '
+        'LayoutControlGroup1
+        '
+        resources.ApplyResources(Me.LayoutControlGroup1, "LayoutControlGroup1")
+        Me.LayoutControlGroup1.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+        Me.LayoutControlGroup1.GroupBordersVisible = False
+        Me.LayoutControlGroup1.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
+        Me.LayoutControlGroup1.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlGroup1.Name = "LayoutControlGroup1"
+        Me.LayoutControlGroup1.OptionsItemText.TextToControlDistance = 5
+        Me.LayoutControlGroup1.Size = New System.Drawing.Size(531, 359)
+        Me.LayoutControlGroup1.TextVisible = False
+        '
+        'LayoutControlItem1
+        '
+        Me.LayoutControlItem1.Control = Me.UPanelGridPocitace
+        resources.ApplyResources(Me.LayoutControlItem1, "LayoutControlItem1")
+        Me.LayoutControlItem1.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem1.Name = "LayoutControlItem1"
+        Me.LayoutControlItem1.Size = New System.Drawing.Size(531, 359)
+        Me.LayoutControlItem1.TextSize = New System.Drawing.Size(0, 0)
+        Me.LayoutControlItem1.TextVisible = False
+        '
+        'GridPocitace
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.Controls.Add(Me.BLayoutControl1)
+        Me.Name = "GridPocitace"
+        CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.BLayoutControl1.ResumeLayout(False)
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents BLayoutControl1 As bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As bLayoutControlGroup
+    Friend WithEvents UPanelGridPocitace As uPanelGrid
+    Friend WithEvents LayoutControlItem1 As bLayoutControlItem
+End Class
+End Namespace

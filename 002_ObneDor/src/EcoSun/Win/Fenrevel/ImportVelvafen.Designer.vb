@@ -1,0 +1,352 @@
+Namespace EcoSun.Win.Fenrevel
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ImportVelvafen
+    Inherits ObneDor.Fw.Win.bXtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ImportVelvafen))
+        Me.BLayoutControlMain = New ObneDor.Fw.Win.bLayoutControl()
+        Me.BButtonEditSubor = New ObneDor.Fw.Win.bButtonEdit()
+        Me.BSimpleButtonZrusit = New ObneDor.Fw.Win.bSimpleButton()
+        Me.BSimpleButtonImport = New ObneDor.Fw.Win.bSimpleButton()
+        Me.BLookUpEditSklad = New ObneDor.Fw.Win.bLookUpEditXpc()
+        Me.BLookUpEditTypDokladu = New ObneDor.Fw.Win.bLookUpEdit()
+        Me.BLookUpEditTypDokladuEU = New ObneDor.Fw.Win.bLookUpEdit()
+        Me.BLookUpEditTypDokladuEUmimo = New ObneDor.Fw.Win.bLookUpEdit()
+        Me.BLayoutControlItemTypDokladuEU = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.BLayoutControlItemTypDokladuEUmimo = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
+        Me.EmptySpaceItem1 = New DevExpress.XtraLayout.EmptySpaceItem()
+        Me.EmptySpaceItem3 = New DevExpress.XtraLayout.EmptySpaceItem()
+        Me.BLayoutControlItemImport = New ObneDor.Fw.Win.bLayoutControlItem()
+        Me.BLayoutControlItemZrusit = New ObneDor.Fw.Win.bLayoutControlItem()
+        Me.BLayoutControlItemAdresar = New ObneDor.Fw.Win.bLayoutControlItem()
+        Me.BLayoutControlItemTypDokladu = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.BEmptySpaceItem1 = New ObneDor.Fw.Win.bEmptySpaceItem()
+        Me.BLayoutControlItemSklad = New DevExpress.XtraLayout.LayoutControlItem()
+        CType(Me.BLayoutControlMain, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BLayoutControlMain.SuspendLayout()
+        CType(Me.BButtonEditSubor.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BLookUpEditSklad.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BLookUpEditTypDokladu.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BLookUpEditTypDokladuEU.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BLookUpEditTypDokladuEUmimo.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BLayoutControlItemTypDokladuEU, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BLayoutControlItemTypDokladuEUmimo, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Root, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.EmptySpaceItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.EmptySpaceItem3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BLayoutControlItemImport, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BLayoutControlItemZrusit, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BLayoutControlItemAdresar, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BLayoutControlItemTypDokladu, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BEmptySpaceItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BLayoutControlItemSklad, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BLayoutControlMain
+        '
+        Me.BLayoutControlMain.Controls.Add(Me.BButtonEditSubor)
+        Me.BLayoutControlMain.Controls.Add(Me.BSimpleButtonZrusit)
+        Me.BLayoutControlMain.Controls.Add(Me.BSimpleButtonImport)
+        Me.BLayoutControlMain.Controls.Add(Me.BLookUpEditSklad)
+        Me.BLayoutControlMain.Controls.Add(Me.BLookUpEditTypDokladu)
+        Me.BLayoutControlMain.Controls.Add(Me.BLookUpEditTypDokladuEU)
+        Me.BLayoutControlMain.Controls.Add(Me.BLookUpEditTypDokladuEUmimo)
+        Me.BLayoutControlMain.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.BLayoutControlMain.HiddenItems.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.BLayoutControlItemTypDokladuEU, Me.BLayoutControlItemTypDokladuEUmimo})
+        Me.BLayoutControlMain.Location = New System.Drawing.Point(0, 0)
+        Me.BLayoutControlMain.Name = "BLayoutControlMain"
+        Me.BLayoutControlMain.OptionsCustomizationForm.DesignTimeCustomizationFormPositionAndSize = New System.Drawing.Rectangle(803, 29, 650, 400)
+        Me.BLayoutControlMain.Root = Me.Root
+        Me.BLayoutControlMain.Size = New System.Drawing.Size(539, 200)
+        Me.BLayoutControlMain.TabIndex = 0
+        Me.BLayoutControlMain.Text = "BLayoutControl1"
+        '
+        'BButtonEditSubor
+        '
+        Me.BButtonEditSubor.EnterIndex = 0
+        Me.BButtonEditSubor.EnterStop = False
+        Me.BButtonEditSubor.HodnotaAutomatickyPamatat = True
+        Me.BButtonEditSubor.Location = New System.Drawing.Point(55, 12)
+        Me.BButtonEditSubor.Name = "BButtonEditSubor"
+        Me.BButtonEditSubor.NoUpAndDown = True
+        Me.BButtonEditSubor.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.BButtonEditSubor.Size = New System.Drawing.Size(472, 20)
+        Me.BButtonEditSubor.StyleController = Me.BLayoutControlMain
+        Me.BButtonEditSubor.TabIndex = 6
+        '
+        'BSimpleButtonZrusit
+        '
+        Me.BSimpleButtonZrusit.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.BSimpleButtonZrusit.EnterIndex = 0
+        Me.BSimpleButtonZrusit.EnterMoveNextControl = False
+        Me.BSimpleButtonZrusit.EnterStop = False
+        Me.BSimpleButtonZrusit.ImageOptions.Image = CType(resources.GetObject("BSimpleButtonZrusit.ImageOptions.Image"), System.Drawing.Image)
+        Me.BSimpleButtonZrusit.Location = New System.Drawing.Point(350, 166)
+        Me.BSimpleButtonZrusit.Name = "BSimpleButtonZrusit"
+        Me.BSimpleButtonZrusit.PaintDisabledAsEnabled = False
+        Me.BSimpleButtonZrusit.Size = New System.Drawing.Size(177, 22)
+        Me.BSimpleButtonZrusit.StyleController = Me.BLayoutControlMain
+        Me.BSimpleButtonZrusit.TabIndex = 5
+        Me.BSimpleButtonZrusit.Text = "Zrušiť"
+        '
+        'BSimpleButtonImport
+        '
+        Me.BSimpleButtonImport.EnterIndex = 0
+        Me.BSimpleButtonImport.EnterMoveNextControl = False
+        Me.BSimpleButtonImport.EnterStop = False
+        Me.BSimpleButtonImport.ImageOptions.Image = CType(resources.GetObject("BSimpleButtonImport.ImageOptions.Image"), System.Drawing.Image)
+        Me.BSimpleButtonImport.Location = New System.Drawing.Point(185, 166)
+        Me.BSimpleButtonImport.Name = "BSimpleButtonImport"
+        Me.BSimpleButtonImport.PaintDisabledAsEnabled = False
+        Me.BSimpleButtonImport.Size = New System.Drawing.Size(161, 22)
+        Me.BSimpleButtonImport.StyleController = Me.BLayoutControlMain
+        Me.BSimpleButtonImport.TabIndex = 4
+        Me.BSimpleButtonImport.Text = "Spustiť import"
+        '
+        'BLookUpEditSklad
+        '
+        Me.BLookUpEditSklad.DajLenPrezeranie = False
+        Me.BLookUpEditSklad.EditValueObject = Nothing
+        Me.BLookUpEditSklad.EnterIndex = 0
+        Me.BLookUpEditSklad.EnterStop = False
+        Me.BLookUpEditSklad.HodnotaAutomatickyPamatat = True
+        Me.BLookUpEditSklad.Location = New System.Drawing.Point(427, 36)
+        Me.BLookUpEditSklad.Name = "BLookUpEditSklad"
+        Me.BLookUpEditSklad.NoCriteriaAutoHodnota = False
+        Me.BLookUpEditSklad.NoUpAndDown = True
+        Me.BLookUpEditSklad.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BLookUpEditSklad.Size = New System.Drawing.Size(100, 20)
+        Me.BLookUpEditSklad.StyleController = Me.BLayoutControlMain
+        Me.BLookUpEditSklad.TabIndex = 51
+        Me.BLookUpEditSklad.VypniTriBodkyTlacitka = False
+        '
+        'BLookUpEditTypDokladu
+        '
+        Me.BLookUpEditTypDokladu.DajLenPrezeranie = False
+        Me.BLookUpEditTypDokladu.EditValueObject = Nothing
+        Me.BLookUpEditTypDokladu.EnterIndex = 0
+        Me.BLookUpEditTypDokladu.EnterStop = False
+        Me.BLookUpEditTypDokladu.HodnotaAutomatickyPamatat = True
+        Me.BLookUpEditTypDokladu.Location = New System.Drawing.Point(132, 36)
+        Me.BLookUpEditTypDokladu.Name = "BLookUpEditTypDokladu"
+        Me.BLookUpEditTypDokladu.NoCriteriaAutoHodnota = False
+        Me.BLookUpEditTypDokladu.NoUpAndDown = True
+        Me.BLookUpEditTypDokladu.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BLookUpEditTypDokladu.Size = New System.Drawing.Size(107, 20)
+        Me.BLookUpEditTypDokladu.StyleController = Me.BLayoutControlMain
+        Me.BLookUpEditTypDokladu.TabIndex = 7
+        Me.BLookUpEditTypDokladu.VypniTriBodkyTlacitka = False
+        '
+        'BLookUpEditTypDokladuEU
+        '
+        Me.BLookUpEditTypDokladuEU.DajLenPrezeranie = False
+        Me.BLookUpEditTypDokladuEU.EditValueObject = Nothing
+        Me.BLookUpEditTypDokladuEU.EnterIndex = 0
+        Me.BLookUpEditTypDokladuEU.EnterStop = False
+        Me.BLookUpEditTypDokladuEU.HodnotaAutomatickyPamatat = True
+        Me.BLookUpEditTypDokladuEU.Location = New System.Drawing.Point(132, 60)
+        Me.BLookUpEditTypDokladuEU.Name = "BLookUpEditTypDokladuEU"
+        Me.BLookUpEditTypDokladuEU.NoCriteriaAutoHodnota = False
+        Me.BLookUpEditTypDokladuEU.NoUpAndDown = True
+        Me.BLookUpEditTypDokladuEU.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BLookUpEditTypDokladuEU.Size = New System.Drawing.Size(107, 20)
+        Me.BLookUpEditTypDokladuEU.StyleController = Me.BLayoutControlMain
+        Me.BLookUpEditTypDokladuEU.TabIndex = 7
+        Me.BLookUpEditTypDokladuEU.VypniTriBodkyTlacitka = False
+        '
+        'BLookUpEditTypDokladuEUmimo
+        '
+        Me.BLookUpEditTypDokladuEUmimo.DajLenPrezeranie = False
+        Me.BLookUpEditTypDokladuEUmimo.EditValueObject = Nothing
+        Me.BLookUpEditTypDokladuEUmimo.EnterIndex = 0
+        Me.BLookUpEditTypDokladuEUmimo.EnterStop = False
+        Me.BLookUpEditTypDokladuEUmimo.HodnotaAutomatickyPamatat = True
+        Me.BLookUpEditTypDokladuEUmimo.Location = New System.Drawing.Point(132, 60)
+        Me.BLookUpEditTypDokladuEUmimo.Name = "BLookUpEditTypDokladuEUmimo"
+        Me.BLookUpEditTypDokladuEUmimo.NoCriteriaAutoHodnota = False
+        Me.BLookUpEditTypDokladuEUmimo.NoUpAndDown = True
+        Me.BLookUpEditTypDokladuEUmimo.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BLookUpEditTypDokladuEUmimo.Size = New System.Drawing.Size(107, 20)
+        Me.BLookUpEditTypDokladuEUmimo.StyleController = Me.BLayoutControlMain
+        Me.BLookUpEditTypDokladuEUmimo.TabIndex = 7
+        Me.BLookUpEditTypDokladuEUmimo.VypniTriBodkyTlacitka = False
+        '
+        'BLayoutControlItemTypDokladuEU
+        '
+        Me.BLayoutControlItemTypDokladuEU.Control = Me.BLookUpEditTypDokladuEU
+        Me.BLayoutControlItemTypDokladuEU.ControlAlignment = System.Drawing.ContentAlignment.TopLeft
+        Me.BLayoutControlItemTypDokladuEU.CustomizationFormText = "Typ dokladu - tuzem.,neplatci EU"
+        Me.BLayoutControlItemTypDokladuEU.Location = New System.Drawing.Point(0, 48)
+        Me.BLayoutControlItemTypDokladuEU.Name = "BLayoutControlItemTypDokladuEU"
+        Me.BLayoutControlItemTypDokladuEU.Size = New System.Drawing.Size(231, 24)
+        Me.BLayoutControlItemTypDokladuEU.Text = "Typ dokladu EÚ"
+        Me.BLayoutControlItemTypDokladuEU.TextSize = New System.Drawing.Size(108, 13)
+        Me.BLayoutControlItemTypDokladuEU.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
+        '
+        'BLayoutControlItemTypDokladuEUmimo
+        '
+        Me.BLayoutControlItemTypDokladuEUmimo.Control = Me.BLookUpEditTypDokladuEUmimo
+        Me.BLayoutControlItemTypDokladuEUmimo.ControlAlignment = System.Drawing.ContentAlignment.TopLeft
+        Me.BLayoutControlItemTypDokladuEUmimo.CustomizationFormText = "Typ dokladu - tuzem.,neplatci EU"
+        Me.BLayoutControlItemTypDokladuEUmimo.Location = New System.Drawing.Point(0, 48)
+        Me.BLayoutControlItemTypDokladuEUmimo.Name = "BLayoutControlItemTypDokladuEUmimo"
+        Me.BLayoutControlItemTypDokladuEUmimo.Size = New System.Drawing.Size(231, 24)
+        Me.BLayoutControlItemTypDokladuEUmimo.Text = "Typ dokladu mimo EÚ"
+        Me.BLayoutControlItemTypDokladuEUmimo.TextSize = New System.Drawing.Size(108, 13)
+        Me.BLayoutControlItemTypDokladuEUmimo.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
+        '
+        'Root
+        '
+        Me.Root.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+        Me.Root.GroupBordersVisible = False
+        Me.Root.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.EmptySpaceItem1, Me.EmptySpaceItem3, Me.BLayoutControlItemImport, Me.BLayoutControlItemZrusit, Me.BLayoutControlItemAdresar, Me.BLayoutControlItemTypDokladu, Me.BEmptySpaceItem1, Me.BLayoutControlItemSklad})
+        Me.Root.Name = "Root"
+        Me.Root.Size = New System.Drawing.Size(539, 200)
+        Me.Root.TextVisible = False
+        '
+        'EmptySpaceItem1
+        '
+        Me.EmptySpaceItem1.AllowHotTrack = False
+        Me.EmptySpaceItem1.Location = New System.Drawing.Point(0, 48)
+        Me.EmptySpaceItem1.Name = "EmptySpaceItem1"
+        Me.EmptySpaceItem1.Size = New System.Drawing.Size(519, 106)
+        Me.EmptySpaceItem1.TextSize = New System.Drawing.Size(0, 0)
+        '
+        'EmptySpaceItem3
+        '
+        Me.EmptySpaceItem3.AllowHotTrack = False
+        Me.EmptySpaceItem3.Location = New System.Drawing.Point(0, 154)
+        Me.EmptySpaceItem3.Name = "EmptySpaceItem3"
+        Me.EmptySpaceItem3.Size = New System.Drawing.Size(173, 26)
+        Me.EmptySpaceItem3.TextSize = New System.Drawing.Size(0, 0)
+        '
+        'BLayoutControlItemImport
+        '
+        Me.BLayoutControlItemImport.Control = Me.BSimpleButtonImport
+        Me.BLayoutControlItemImport.Location = New System.Drawing.Point(173, 154)
+        Me.BLayoutControlItemImport.Name = "BLayoutControlItemImport"
+        Me.BLayoutControlItemImport.Size = New System.Drawing.Size(165, 26)
+        Me.BLayoutControlItemImport.TextSize = New System.Drawing.Size(0, 0)
+        Me.BLayoutControlItemImport.TextVisible = False
+        '
+        'BLayoutControlItemZrusit
+        '
+        Me.BLayoutControlItemZrusit.Control = Me.BSimpleButtonZrusit
+        Me.BLayoutControlItemZrusit.Location = New System.Drawing.Point(338, 154)
+        Me.BLayoutControlItemZrusit.Name = "BLayoutControlItemZrusit"
+        Me.BLayoutControlItemZrusit.Size = New System.Drawing.Size(181, 26)
+        Me.BLayoutControlItemZrusit.TextSize = New System.Drawing.Size(0, 0)
+        Me.BLayoutControlItemZrusit.TextVisible = False
+        '
+        'BLayoutControlItemAdresar
+        '
+        Me.BLayoutControlItemAdresar.Control = Me.BButtonEditSubor
+        Me.BLayoutControlItemAdresar.Location = New System.Drawing.Point(0, 0)
+        Me.BLayoutControlItemAdresar.Name = "BLayoutControlItemAdresar"
+        Me.BLayoutControlItemAdresar.Size = New System.Drawing.Size(519, 24)
+        Me.BLayoutControlItemAdresar.Text = "Adresár"
+        Me.BLayoutControlItemAdresar.TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.BLayoutControlItemAdresar.TextSize = New System.Drawing.Size(38, 13)
+        Me.BLayoutControlItemAdresar.TextToControlDistance = 5
+        '
+        'BLayoutControlItemTypDokladu
+        '
+        Me.BLayoutControlItemTypDokladu.Control = Me.BLookUpEditTypDokladu
+        Me.BLayoutControlItemTypDokladu.CustomizationFormText = "Typ dokladu - tuzem.,neplatci EU"
+        Me.BLayoutControlItemTypDokladu.Location = New System.Drawing.Point(0, 24)
+        Me.BLayoutControlItemTypDokladu.Name = "BLayoutControlItemTypDokladu"
+        Me.BLayoutControlItemTypDokladu.Size = New System.Drawing.Size(231, 24)
+        Me.BLayoutControlItemTypDokladu.Text = "Typ dokladu Tuzemsko"
+        Me.BLayoutControlItemTypDokladu.TextSize = New System.Drawing.Size(108, 13)
+        '
+        'BEmptySpaceItem1
+        '
+        Me.BEmptySpaceItem1.AllowHotTrack = False
+        Me.BEmptySpaceItem1.Location = New System.Drawing.Point(231, 24)
+        Me.BEmptySpaceItem1.Name = "BEmptySpaceItem1"
+        Me.BEmptySpaceItem1.Size = New System.Drawing.Size(99, 24)
+        Me.BEmptySpaceItem1.TextSize = New System.Drawing.Size(0, 0)
+        '
+        'BLayoutControlItemSklad
+        '
+        Me.BLayoutControlItemSklad.Control = Me.BLookUpEditSklad
+        Me.BLayoutControlItemSklad.ControlAlignment = System.Drawing.ContentAlignment.TopLeft
+        Me.BLayoutControlItemSklad.CustomizationFormText = "Sklad"
+        Me.BLayoutControlItemSklad.Location = New System.Drawing.Point(330, 24)
+        Me.BLayoutControlItemSklad.Name = "BLayoutControlItemSklad"
+        Me.BLayoutControlItemSklad.Size = New System.Drawing.Size(189, 24)
+        Me.BLayoutControlItemSklad.Text = "Import do skladu"
+        Me.BLayoutControlItemSklad.TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.BLayoutControlItemSklad.TextSize = New System.Drawing.Size(80, 13)
+        Me.BLayoutControlItemSklad.TextToControlDistance = 5
+        '
+        'ImportVelvafen
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.CancelButton = Me.BSimpleButtonZrusit
+        Me.ClientSize = New System.Drawing.Size(539, 200)
+        Me.Controls.Add(Me.BLayoutControlMain)
+        Me.Name = "ImportVelvafen"
+        Me.Text = "Import DL zo súboru VELVAFEN"
+        CType(Me.BLayoutControlMain, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.BLayoutControlMain.ResumeLayout(False)
+        CType(Me.BButtonEditSubor.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BLookUpEditSklad.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BLookUpEditTypDokladu.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BLookUpEditTypDokladuEU.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BLookUpEditTypDokladuEUmimo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BLayoutControlItemTypDokladuEU, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BLayoutControlItemTypDokladuEUmimo, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Root, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.EmptySpaceItem1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.EmptySpaceItem3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BLayoutControlItemImport, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BLayoutControlItemZrusit, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BLayoutControlItemAdresar, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BLayoutControlItemTypDokladu, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BEmptySpaceItem1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BLayoutControlItemSklad, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents BLayoutControlMain As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents BSimpleButtonZrusit As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonImport As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents Root As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLayoutControlItemImport As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItemZrusit As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditSklad As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLayoutControlItemSklad As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpEditTypDokladu As ObneDor.Fw.Win.bLookUpEdit
+    Friend WithEvents BLayoutControlItemTypDokladu As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BEmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BLookUpEditTypDokladuEU As ObneDor.Fw.Win.bLookUpEdit
+    Friend WithEvents BLookUpEditTypDokladuEUmimo As ObneDor.Fw.Win.bLookUpEdit
+    Friend WithEvents BLayoutControlItemTypDokladuEU As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLayoutControlItemTypDokladuEUmimo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BButtonEditSubor As ObneDor.Fw.Win.bButtonEdit
+    Friend WithEvents BLayoutControlItemAdresar As ObneDor.Fw.Win.bLayoutControlItem
+End Class
+End Namespace

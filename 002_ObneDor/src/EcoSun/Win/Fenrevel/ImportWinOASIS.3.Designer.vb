@@ -1,0 +1,72 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class ImportWinOASIS
+    Inherits ObneDor.EcoSun.Win.Fenrevel.ImportWinVfp
+
+    Friend WithEvents BSimpleButton26 As Fw.Win.bSimpleButton
+    Private WithEvents btnParamDokladov As bButtonImport
+    Friend WithEvents BCheckEditImpPoznDokl As Fw.Win.bCheckEdit
+    Friend WithEvents btnUzivatelia As bButtonImport
+    Friend WithEvents btnOV As bButtonImport
+    Friend WithEvents btnOD As bButtonImport
+    Friend WithEvents btnColSadzobnik As bButtonImport
+    Friend WithEvents btnUhrady As bButtonImport
+    Friend WithEvents LayoutControlItem38 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem5 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem34 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem2 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem36 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem23 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem24 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem25 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem21 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem20 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem19 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem35 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem11 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem45 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlColnySadzobnik As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem13 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem33 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem32 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem12 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem16 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem10 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem17 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem26 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem27 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem28 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem29 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem22 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem14 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem15 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem9 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem41 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem46 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem47 As Fw.Win.bLayoutControlItem
+    Friend WithEvents SimpleLabelItem1 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents EmptySpaceItem1 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem16 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem17 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem19 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem15 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem6 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem8 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem12 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem20 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem21 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem8 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem4 As Fw.Win.bLayoutControlItem
+    Friend WithEvents SimpleLabelItem4 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItem5 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents LayoutControlItem31 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem30 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem39 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem44 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem14 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem42 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem43 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem5 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem23 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem25 As Fw.Win.bEmptySpaceItem
+End Class
+End Namespace

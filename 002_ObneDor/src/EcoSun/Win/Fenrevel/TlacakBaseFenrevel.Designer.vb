@@ -1,0 +1,35 @@
+Namespace EcoSun.Win.Fenrevel
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class TlacakBaseFenrevel
+    Inherits ObneDor.EcoSun.Win.TlacakBase
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(TlacakBaseFenrevel))
+        Me.SuspendLayout()
+        '
+        '$this
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.Name = "TlacakBaseFenrevel"
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class
+End Namespace

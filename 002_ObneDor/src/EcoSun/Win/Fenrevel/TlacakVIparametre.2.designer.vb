@@ -1,0 +1,73 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class TlacakVIparametre
+    Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakBaseFenrevel
+
+    Public WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Public WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents CheckEditTlacCisloTov As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEditNeSpodTextDokl As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEditNeVrchTextDokl As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEditnetlacPoznPolozky As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents BImageComboBoxEditTriedPoloziek As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents CheckEditTlacEANPoloziek As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEditTriedVzostupne As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEditTalcObrazKarty As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents BTextEditKoncovka As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BGridLookUpEditPostfix As ObneDor.Fw.Win.bGridLookUpEditXno
+    Friend WithEvents GridView6 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BImageComboBoxSposobTlacPoVyst As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BImageComboBoxCoTlacPriKlavese As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents CheckEditTlacVC As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem14 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem16 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem7 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemTlacitEANPoloziek As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem8 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem11 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents SeparatorControl1 As DevExpress.XtraEditors.SeparatorControl
+    Friend WithEvents LayoutControlItem10 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents SeparatorControl2 As DevExpress.XtraEditors.SeparatorControl
+    Friend WithEvents LayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BImageComboBoxCoTlacPriAltKlavese As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditTlacitCeny As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditTlacitNazov2 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditTlacitPoradie As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItemPoradie As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditTlacitNazov3 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BCheckEditTlacPredajCeny As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BImageComboBoxEditCenovaHladina As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BLayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BImageComboBoxEditZdanenie As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BLayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditTlacitZakazky As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItemZakazky As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditTlacitSarze As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem5 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BCheckEditTlacitHmotnost As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItemTlacitHmotnost As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditRozpisVedlMJ As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditUctovnyPredpis As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItemTlacitUctoPredpis As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditZjednotitKopie As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItem9 As ObneDor.Fw.Win.bLayoutControlItem
+End Class
+End Namespace

@@ -1,0 +1,64 @@
+Imports DevExpress.Data.Filtering
+Imports DevExpress.XtraBars
+Imports ObneDor.EcoSun.Data
+Imports ObneDor.Fw.Win
+
+Namespace EcoSun.Win.Fenrevel
+Public Class VyberVariantovHelper
+    Inherits ToolbarComboHelper
+
+    Private ADE As ObneDor.EcoSun.Data.AplikaciaDataEcosun
+
+    Public Sub New(lPanel As uPanelGrid, lBarEditItemVyber As BarEditItem, pADE As AplikaciaDataEcosun)
+        MyBase.New(lPanel, lBarEditItemVyber)
+        ' Turns on the base class switch that applies criteria even when the chosen value is
+        ' empty.
+        MyBase.VyvolajUplatnitCriteriaPrePrazdnuHodnotu = True
+        ADE = pADE
+    End Sub
+
+    Public Overrides Sub NastavCriteria(lToolbarComboItem As ToolbarComboItem)
+        MyBase.NastavCriteria(lToolbarComboItem)
+        ' Cleared first, so any key outside the four cases leaves the list unfiltered.
+        Me.CriteriaVyber = Nothing
+        ' Keys are the Integer values of eVariantTyp stored by NaplnZoznam.
+        Select Case CType(lToolbarComboItem.Kluc, tKatalog.eVariantTyp)
+            Case tKatalog.eVariantTyp.Vsetky
+                Me.CriteriaVyber = Nothing
+            Case tKatalog.eVariantTyp.Sumarne
+                Me.CriteriaVyber = tKatalog.VariantCriteriaLenSumarne(ADE)
+            Case tKatalog.eVariantTyp.Varianty
+                Me.CriteriaVyber = tKatalog.VariantCriteriaLenVarianty(ADE)
+            Case tKatalog.eVariantTyp.BezVariantov
+                Me.CriteriaVyber = tKatalog.VariantCriteriaBezVariantov(ADE)
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Four fixed entries whose keys are eVariantTyp values, so NastavCriteria can cast the key
+    ''' back.
+    ''' </summary>
+    Public Overrides Sub NaplnZoznam()
+        MyBase.NaplnZoznam()
+        Dim lVariantKat As New VyberVariantovItemKat()
+        lVariantKat.Kluc = Convert.ToInt32(tKatalog.eVariantTyp.Vsetky)
+        lVariantKat.Nazov = "Všetky"
+        Me.Zoznam.Add(lVariantKat.Kluc, lVariantKat)
+
+        lVariantKat = New VyberVariantovItemKat()
+        lVariantKat.Kluc = Convert.ToInt32(tKatalog.eVariantTyp.Sumarne)
+        lVariantKat.Nazov = "Sumárne"
+        Me.Zoznam.Add(lVariantKat.Kluc, lVariantKat)
+
+        lVariantKat = New VyberVariantovItemKat()
+        lVariantKat.Kluc = Convert.ToInt32(tKatalog.eVariantTyp.Varianty)
+        lVariantKat.Nazov = "Varianty"
+        Me.Zoznam.Add(lVariantKat.Kluc, lVariantKat)
+
+        lVariantKat = New VyberVariantovItemKat()
+        lVariantKat.Kluc = CInt(tKatalog.eVariantTyp.BezVariantov)
+        lVariantKat.Nazov = "Bez variantov"
+        Me.Zoznam.Add(lVariantKat.Kluc, lVariantKat)
+    End Sub
+End Class
+End Namespace

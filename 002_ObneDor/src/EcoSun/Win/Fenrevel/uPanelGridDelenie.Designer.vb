@@ -1,0 +1,356 @@
+Namespace EcoSun.Win.Fenrevel
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class uPanelGridDelenie
+    Inherits uPanelGrid
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(uPanelGridDelenie))
+        Me.BarButtonItemTlacFA = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemGenerovatPV = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarFilter = New DevExpress.XtraBars.Bar()
+        Me.BarEditItemTypZavazku = New DevExpress.XtraBars.BarEditItem()
+        Me.RepositoryItemComboBoxTypZavazku = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
+        Me.BarEditItemVyberDatumov = New DevExpress.XtraBars.BarEditItem()
+        Me.RepositoryItemCheckedComboBoxEditVyberDatumov = New DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit()
+        Me.RepositoryItemComboBoxVyberDatumu = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
+        Me.BarButtonItemKontrolaIBANNaFS = New DevExpress.XtraBars.BarButtonItem()
+        Me.RepositoryItemTextEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit()
+        Me.RepositoryItemTextEdit2 = New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit()
+        Me.BarButtonItemZmenitNaHotove = New DevExpress.XtraBars.BarButtonItem()
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemComboBoxTypZavazku, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemCheckedComboBoxEditVyberDatumov, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemComboBoxVyberDatumu, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemTextEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemTextEdit2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BarManagerGrid
+        '
+        Me.BarManagerGrid.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.BarFilter})
+        Me.BarManagerGrid.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonItemTlacFA, Me.BarButtonItemGenerovatPV, Me.BarEditItemTypZavazku, Me.BarButtonItemKontrolaIBANNaFS, Me.BarEditItemVyberDatumov, Me.BarButtonItemZmenitNaHotove})
+        Me.BarManagerGrid.MaxItemId = 41
+        Me.BarManagerGrid.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemComboBoxTypZavazku, Me.RepositoryItemTextEdit1, Me.RepositoryItemComboBoxVyberDatumu, Me.RepositoryItemTextEdit2, Me.RepositoryItemCheckedComboBoxEditVyberDatumov})
+        '
+        'BarHlavny
+        '
+        Me.BarHlavny.DockRow = 0
+        Me.BarHlavny.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.BarButtonItemZmenitNaHotove, DevExpress.XtraBars.BarItemPaintStyle.Caption)})
+        Me.BarHlavny.OptionsBar.AllowQuickCustomization = False
+        Me.BarHlavny.OptionsBar.DisableClose = True
+        Me.BarHlavny.OptionsBar.DisableCustomization = True
+        Me.BarHlavny.OptionsBar.DrawBorder = False
+        Me.BarHlavny.OptionsBar.DrawDragBorder = False
+        Me.BarHlavny.OptionsBar.UseWholeRow = True
+        '
+        'BarStatic
+        '
+        Me.BarStatic.OptionsBar.AllowQuickCustomization = False
+        Me.BarStatic.OptionsBar.DrawBorder = False
+        Me.BarStatic.OptionsBar.DrawDragBorder = False
+        Me.BarStatic.OptionsBar.UseWholeRow = True
+        '
+        'GridControl
+        '
+        Me.GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip = CType(resources.GetObject("GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip"), DevExpress.Utils.DefaultBoolean)
+        Me.GridControl.EmbeddedNavigator.Anchor = CType(resources.GetObject("GridControl.EmbeddedNavigator.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.GridControl.EmbeddedNavigator.BackgroundImageLayout = CType(resources.GetObject("GridControl.EmbeddedNavigator.BackgroundImageLayout"), System.Windows.Forms.ImageLayout)
+        Me.GridControl.EmbeddedNavigator.ImeMode = CType(resources.GetObject("GridControl.EmbeddedNavigator.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.GridControl.EmbeddedNavigator.Margin = CType(resources.GetObject("GridControl.EmbeddedNavigator.Margin"), System.Windows.Forms.Padding)
+        Me.GridControl.EmbeddedNavigator.TextLocation = CType(resources.GetObject("GridControl.EmbeddedNavigator.TextLocation"), DevExpress.XtraEditors.NavigatorButtonsTextLocation)
+        Me.GridControl.EmbeddedNavigator.ToolTipIconType = CType(resources.GetObject("GridControl.EmbeddedNavigator.ToolTipIconType"), DevExpress.Utils.ToolTipIconType)
+        resources.ApplyResources(Me.GridControl, "GridControl")
+        '
+        'BarButtonItemPohladyUlozitAktualny
+        '
+        Me.BarButtonItemPohladyUlozitAktualny.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPohladyUlozitAktualny.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'Bar2
+        '
+        Me.Bar2.Offset = 0
+        '
+        'BarSubItemTlac
+        '
+        Me.BarSubItemTlac.ImageOptions.Image = CType(resources.GetObject("BarSubItemTlac.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVyber1
+        '
+        Me.BarButtonItemVyber1.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVyber1.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemVyber1.ItemAppearance.Normal.FontStyleDelta = CType(resources.GetObject("BarButtonItemVyber1.ItemAppearance.Normal.FontStyleDelta"), System.Drawing.FontStyle)
+        Me.BarButtonItemVyber1.ItemAppearance.Normal.Options.UseFont = True
+        '
+        'BarSubItemZaznam
+        '
+        Me.BarSubItemZaznam.ImageOptions.Image = CType(resources.GetObject("BarSubItemZaznam.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarSubItemTabulka
+        '
+        Me.BarSubItemTabulka.ImageOptions.Image = CType(resources.GetObject("BarSubItemTabulka.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'GridView
+        '
+        Me.GridView.DetailHeight = 652
+        Me.GridView.OptionsHint.ShowCellHints = False
+        Me.GridView.OptionsHint.ShowFooterHints = False
+        Me.GridView.OptionsView.ShowGroupPanel = False
+        '
+        'BarSubItemDalsie
+        '
+        Me.BarSubItemDalsie.ImageOptions.Image = CType(resources.GetObject("BarSubItemDalsie.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVymaz
+        '
+        Me.BarButtonItemVymaz.Enabled = False
+        Me.BarButtonItemVymaz.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVymaz.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemRefresh
+        '
+        Me.BarButtonItemRefresh.ImageOptions.Image = CType(resources.GetObject("BarButtonItemRefresh.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarCheckItemFilter
+        '
+        Me.BarCheckItemFilter.ImageOptions.Image = CType(resources.GetObject("BarCheckItemFilter.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemFind
+        '
+        Me.BarButtonItemFind.ImageOptions.Image = CType(resources.GetObject("BarButtonItemFind.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemNovy
+        '
+        Me.BarButtonItemNovy.ImageOptions.Image = CType(resources.GetObject("BarButtonItemNovy.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemOprava
+        '
+        Me.BarButtonItemOprava.Enabled = False
+        Me.BarButtonItemOprava.ImageOptions.Image = CType(resources.GetObject("BarButtonItemOprava.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemPivot
+        '
+        Me.BarButtonItemPivot.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPivot.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemExportExcel
+        '
+        Me.BarButtonItemExportExcel.ImageOptions.Image = CType(resources.GetObject("BarButtonItemExportExcel.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemStromObjektu
+        '
+        Me.BarButtonItemStromObjektu.ImageOptions.Image = CType(resources.GetObject("BarButtonItemStromObjektu.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemCopy
+        '
+        Me.BarButtonItemCopy.ImageOptions.Image = CType(resources.GetObject("BarButtonItemCopy.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemHromadnaZmena
+        '
+        Me.BarButtonItemHromadnaZmena.ImageOptions.Image = CType(resources.GetObject("BarButtonItemHromadnaZmena.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemMail
+        '
+        Me.BarButtonItemMail.ImageOptions.Image = CType(resources.GetObject("BarButtonItemMail.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'barButtonItemCriteriaSetting
+        '
+        Me.barButtonItemCriteriaSetting.ImageOptions.Image = CType(resources.GetObject("barButtonItemCriteriaSetting.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVlastnik
+        '
+        Me.BarButtonItemVlastnik.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVlastnik.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemPrehladDatSnap
+        '
+        Me.BarButtonItemPrehladDatSnap.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPrehladDatSnap.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemDash
+        '
+        Me.BarButtonItemDash.ImageOptions.Image = CType(resources.GetObject("BarButtonItemDash.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemDash.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemDash.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemKategorie
+        '
+        Me.BarButtonItemKategorie.ImageOptions.Image = CType(resources.GetObject("BarButtonItemKategorie.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemNastavenia
+        '
+        Me.BarButtonItemNastavenia.ImageOptions.Image = CType(resources.GetObject("BarButtonItemNastavenia.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemNastavenia.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemNastavenia.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'barEditItemSposob1
+        '
+        Me.barEditItemSposob1.ImageOptions.Image = CType(resources.GetObject("barEditItemSposob1.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarSubItemFunkcieBase
+        '
+        Me.BarSubItemFunkcieBase.ImageOptions.Image = CType(resources.GetObject("BarSubItemFunkcieBase.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarSubItemFunkcieBase.ImageOptions.LargeImage = CType(resources.GetObject("BarSubItemFunkcieBase.ImageOptions.LargeImage"), System.Drawing.Image)
+        Me.BarSubItemFunkcieBase.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemGenerovatPV), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemZmenitNaHotove)})
+        '
+        'BarButtonItemPrezeranie
+        '
+        Me.BarButtonItemPrezeranie.Enabled = False
+        Me.BarButtonItemPrezeranie.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPrezeranie.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemPrezeranie.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemPrezeranie.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarCheckItemQuickSearch
+        '
+        Me.BarCheckItemQuickSearch.ImageOptions.Image = CType(resources.GetObject("BarCheckItemQuickSearch.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarCheckItemQuickSearch.ImageOptions.LargeImage = CType(resources.GetObject("BarCheckItemQuickSearch.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemMenu
+        '
+        Me.BarButtonItemMenu.ItemAppearance.Normal.FontSizeDelta = CType(resources.GetObject("BarButtonItemMenu.ItemAppearance.Normal.FontSizeDelta"), Integer)
+        Me.BarButtonItemMenu.ItemAppearance.Normal.Options.UseFont = True
+        '
+        'BarSubItemServisneNastroje
+        '
+        Me.BarSubItemServisneNastroje.ImageOptions.Image = CType(resources.GetObject("BarSubItemServisneNastroje.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarSubItemServisneNastroje.ImageOptions.LargeImage = CType(resources.GetObject("BarSubItemServisneNastroje.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemZamknutDoklad
+        '
+        Me.BarButtonItemZamknutDoklad.ImageOptions.Image = CType(resources.GetObject("BarButtonItemZamknutDoklad.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemOdomknutDoklad
+        '
+        Me.BarButtonItemOdomknutDoklad.ImageOptions.Image = CType(resources.GetObject("BarButtonItemOdomknutDoklad.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemIkonaKopia
+        '
+        Me.BarButtonItemIkonaKopia.ImageOptions.Image = CType(resources.GetObject("BarButtonItemIkonaKopia.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemTlacFA
+        '
+        resources.ApplyResources(Me.BarButtonItemTlacFA, "BarButtonItemTlacFA")
+        Me.BarButtonItemTlacFA.Id = 32
+        Me.BarButtonItemTlacFA.Name = "BarButtonItemTlacFA"
+        '
+        'BarButtonItemGenerovatPV
+        '
+        resources.ApplyResources(Me.BarButtonItemGenerovatPV, "BarButtonItemGenerovatPV")
+        Me.BarButtonItemGenerovatPV.Id = 33
+        Me.BarButtonItemGenerovatPV.Name = "BarButtonItemGenerovatPV"
+        '
+        'BarFilter
+        '
+        Me.BarFilter.BarName = "BarFilter"
+        Me.BarFilter.DockCol = 0
+        Me.BarFilter.DockRow = 1
+        Me.BarFilter.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.BarFilter.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.Width, Me.BarEditItemTypZavazku, "", False, True, True, 174), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.Width, Me.BarEditItemVyberDatumov, "", False, True, True, 212)})
+        Me.BarFilter.OptionsBar.AllowQuickCustomization = False
+        Me.BarFilter.OptionsBar.DisableClose = True
+        Me.BarFilter.OptionsBar.DisableCustomization = True
+        Me.BarFilter.OptionsBar.DrawBorder = False
+        Me.BarFilter.OptionsBar.DrawDragBorder = False
+        Me.BarFilter.OptionsBar.UseWholeRow = True
+        resources.ApplyResources(Me.BarFilter, "BarFilter")
+        '
+        'BarEditItemTypZavazku
+        '
+        resources.ApplyResources(Me.BarEditItemTypZavazku, "BarEditItemTypZavazku")
+        Me.BarEditItemTypZavazku.Edit = Me.RepositoryItemComboBoxTypZavazku
+        Me.BarEditItemTypZavazku.Id = 34
+        Me.BarEditItemTypZavazku.Name = "BarEditItemTypZavazku"
+        '
+        'RepositoryItemComboBoxTypZavazku
+        '
+        resources.ApplyResources(Me.RepositoryItemComboBoxTypZavazku, "RepositoryItemComboBoxTypZavazku")
+        Me.RepositoryItemComboBoxTypZavazku.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("RepositoryItemComboBoxTypZavazku.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.RepositoryItemComboBoxTypZavazku.Name = "RepositoryItemComboBoxTypZavazku"
+        Me.RepositoryItemComboBoxTypZavazku.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.HideTextEditor
+        '
+        'BarEditItemVyberDatumov
+        '
+        resources.ApplyResources(Me.BarEditItemVyberDatumov, "BarEditItemVyberDatumov")
+        Me.BarEditItemVyberDatumov.Edit = Me.RepositoryItemCheckedComboBoxEditVyberDatumov
+        Me.BarEditItemVyberDatumov.Id = 39
+        Me.BarEditItemVyberDatumov.Name = "BarEditItemVyberDatumov"
+        '
+        'RepositoryItemCheckedComboBoxEditVyberDatumov
+        '
+        resources.ApplyResources(Me.RepositoryItemCheckedComboBoxEditVyberDatumov, "RepositoryItemCheckedComboBoxEditVyberDatumov")
+        Me.RepositoryItemCheckedComboBoxEditVyberDatumov.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("RepositoryItemCheckedComboBoxEditVyberDatumov.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.RepositoryItemCheckedComboBoxEditVyberDatumov.Name = "RepositoryItemCheckedComboBoxEditVyberDatumov"
+        '
+        'RepositoryItemComboBoxVyberDatumu
+        '
+        resources.ApplyResources(Me.RepositoryItemComboBoxVyberDatumu, "RepositoryItemComboBoxVyberDatumu")
+        Me.RepositoryItemComboBoxVyberDatumu.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("RepositoryItemComboBoxVyberDatumu.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.RepositoryItemComboBoxVyberDatumu.Name = "RepositoryItemComboBoxVyberDatumu"
+        '
+        'BarButtonItemKontrolaIBANNaFS
+        '
+        resources.ApplyResources(Me.BarButtonItemKontrolaIBANNaFS, "BarButtonItemKontrolaIBANNaFS")
+        Me.BarButtonItemKontrolaIBANNaFS.Id = 35
+        Me.BarButtonItemKontrolaIBANNaFS.Name = "BarButtonItemKontrolaIBANNaFS"
+        '
+        'RepositoryItemTextEdit1
+        '
+        resources.ApplyResources(Me.RepositoryItemTextEdit1, "RepositoryItemTextEdit1")
+        Me.RepositoryItemTextEdit1.Name = "RepositoryItemTextEdit1"
+        '
+        'RepositoryItemTextEdit2
+        '
+        resources.ApplyResources(Me.RepositoryItemTextEdit2, "RepositoryItemTextEdit2")
+        Me.RepositoryItemTextEdit2.Name = "RepositoryItemTextEdit2"
+        '
+        'BarButtonItemZmenitNaHotove
+        '
+        resources.ApplyResources(Me.BarButtonItemZmenitNaHotove, "BarButtonItemZmenitNaHotove")
+        Me.BarButtonItemZmenitNaHotove.Id = 40
+        Me.BarButtonItemZmenitNaHotove.Name = "BarButtonItemZmenitNaHotove"
+        Me.BarButtonItemZmenitNaHotove.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
+        '
+        'uPanelGridDelenie
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.Name = "uPanelGridDelenie"
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemComboBoxTypZavazku, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemCheckedComboBoxEditVyberDatumov, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemComboBoxVyberDatumu, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemTextEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemTextEdit2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents BarButtonItemTlacFA As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemGenerovatPV As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarFilter As DevExpress.XtraBars.Bar
+    Friend WithEvents BarEditItemTypZavazku As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemComboBoxTypZavazku As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BarButtonItemKontrolaIBANNaFS As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepositoryItemComboBoxVyberDatumu As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents RepositoryItemTextEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents BarEditItemVyberDatumov As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCheckedComboBoxEditVyberDatumov As DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit
+    Friend WithEvents RepositoryItemTextEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents BarButtonItemZmenitNaHotove As DevExpress.XtraBars.BarButtonItem
+End Class
+End Namespace

@@ -1,0 +1,290 @@
+Imports System.ComponentModel
+
+
+Namespace EcoSun.Win.Fenrevel
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class uPanelGridEFakturyOdoslanePrijate
+    Inherits ObneDor.Fw.Win.uPanelGrid
+
+    'Form overrides dispose to clean up the component list.
+    <DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As ComponentModel.ComponentResourceManager = New ComponentModel.ComponentResourceManager(GetType(uPanelGridEFakturyOdoslanePrijate))
+        Me.btnNahladHtml = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnOtvoritXml = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnOtvorSunDokl = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnXmlPrilohy = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnMainOdoslatAleboStiahnut = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnImportovatDoFD = New DevExpress.XtraBars.BarButtonItem()
+        CType(Me.BarManagerGrid, ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl, ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuGrid, ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView, ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuMail, ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuNovyCopy, ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BarManagerGrid
+        '
+        Me.BarManagerGrid.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.btnNahladHtml, Me.btnOtvoritXml, Me.btnOtvorSunDokl, Me.btnXmlPrilohy, Me.btnMainOdoslatAleboStiahnut, Me.btnImportovatDoFD})
+        Me.BarManagerGrid.MaxItemId = 128
+        '
+        'BarHlavny
+        '
+        Me.BarHlavny.DockRow = 0
+        Me.BarHlavny.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnMainOdoslatAleboStiahnut), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNahladHtml), New DevExpress.XtraBars.LinkPersistInfo(Me.btnOtvoritXml), New DevExpress.XtraBars.LinkPersistInfo(Me.btnXmlPrilohy), New DevExpress.XtraBars.LinkPersistInfo(Me.btnOtvorSunDokl), New DevExpress.XtraBars.LinkPersistInfo(Me.btnImportovatDoFD)})
+        Me.BarHlavny.OptionsBar.AllowQuickCustomization = False
+        Me.BarHlavny.OptionsBar.DisableClose = True
+        Me.BarHlavny.OptionsBar.DisableCustomization = True
+        Me.BarHlavny.OptionsBar.DrawBorder = False
+        Me.BarHlavny.OptionsBar.DrawDragBorder = False
+        Me.BarHlavny.OptionsBar.UseWholeRow = True
+        '
+        'BarStatic
+        '
+        Me.BarStatic.OptionsBar.AllowQuickCustomization = False
+        Me.BarStatic.OptionsBar.DrawBorder = False
+        Me.BarStatic.OptionsBar.DrawDragBorder = False
+        Me.BarStatic.OptionsBar.UseWholeRow = True
+        '
+        'GridControl
+        '
+        Me.GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip = CType(resources.GetObject("GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip"), DevExpress.Utils.DefaultBoolean)
+        Me.GridControl.EmbeddedNavigator.Anchor = CType(resources.GetObject("GridControl.EmbeddedNavigator.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.GridControl.EmbeddedNavigator.BackgroundImageLayout = CType(resources.GetObject("GridControl.EmbeddedNavigator.BackgroundImageLayout"), System.Windows.Forms.ImageLayout)
+        Me.GridControl.EmbeddedNavigator.ImeMode = CType(resources.GetObject("GridControl.EmbeddedNavigator.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.GridControl.EmbeddedNavigator.TextLocation = CType(resources.GetObject("GridControl.EmbeddedNavigator.TextLocation"), DevExpress.XtraEditors.NavigatorButtonsTextLocation)
+        Me.GridControl.EmbeddedNavigator.ToolTipIconType = CType(resources.GetObject("GridControl.EmbeddedNavigator.ToolTipIconType"), DevExpress.Utils.ToolTipIconType)
+        resources.ApplyResources(Me.GridControl, "GridControl")
+        '
+        'BarButtonItemPohladyUlozitAktualny
+        '
+        Me.BarButtonItemPohladyUlozitAktualny.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPohladyUlozitAktualny.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'Bar2
+        '
+        Me.Bar2.DockRow = 1
+        '
+        'BarSubItemTlac
+        '
+        Me.BarSubItemTlac.ImageOptions.Image = CType(resources.GetObject("BarSubItemTlac.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVyber1
+        '
+        Me.BarButtonItemVyber1.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVyber1.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemVyber1.ItemAppearance.Normal.FontStyleDelta = CType(resources.GetObject("BarButtonItemVyber1.ItemAppearance.Normal.FontStyleDelta"), System.Drawing.FontStyle)
+        Me.BarButtonItemVyber1.ItemAppearance.Normal.Options.UseFont = True
+        '
+        'BarSubItemZaznam
+        '
+        Me.BarSubItemZaznam.ImageOptions.Image = CType(resources.GetObject("BarSubItemZaznam.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarSubItemTabulka
+        '
+        Me.BarSubItemTabulka.ImageOptions.Image = CType(resources.GetObject("BarSubItemTabulka.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'GridView
+        '
+        Me.GridView.OptionsHint.ShowCellHints = False
+        Me.GridView.OptionsHint.ShowFooterHints = False
+        Me.GridView.OptionsView.ShowGroupPanel = False
+        '
+        'BarSubItemDalsie
+        '
+        Me.BarSubItemDalsie.ImageOptions.Image = CType(resources.GetObject("BarSubItemDalsie.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVymaz
+        '
+        Me.BarButtonItemVymaz.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVymaz.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemRefresh
+        '
+        Me.BarButtonItemRefresh.ImageOptions.Image = CType(resources.GetObject("BarButtonItemRefresh.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarCheckItemFilter
+        '
+        Me.BarCheckItemFilter.ImageOptions.Image = CType(resources.GetObject("BarCheckItemFilter.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemFind
+        '
+        Me.BarButtonItemFind.ImageOptions.Image = CType(resources.GetObject("BarButtonItemFind.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemNovy
+        '
+        Me.BarButtonItemNovy.ImageOptions.Image = CType(resources.GetObject("BarButtonItemNovy.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemOprava
+        '
+        Me.BarButtonItemOprava.ImageOptions.Image = CType(resources.GetObject("BarButtonItemOprava.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemPivot
+        '
+        Me.BarButtonItemPivot.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPivot.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemExportExcel
+        '
+        Me.BarButtonItemExportExcel.ImageOptions.Image = CType(resources.GetObject("BarButtonItemExportExcel.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemStromObjektu
+        '
+        Me.BarButtonItemStromObjektu.ImageOptions.Image = CType(resources.GetObject("BarButtonItemStromObjektu.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemCopy
+        '
+        Me.BarButtonItemCopy.ImageOptions.Image = CType(resources.GetObject("BarButtonItemCopy.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemHromadnaZmena
+        '
+        Me.BarButtonItemHromadnaZmena.ImageOptions.Image = CType(resources.GetObject("BarButtonItemHromadnaZmena.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemMail
+        '
+        Me.BarButtonItemMail.ImageOptions.Image = CType(resources.GetObject("BarButtonItemMail.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'barButtonItemCriteriaSetting
+        '
+        Me.barButtonItemCriteriaSetting.ImageOptions.Image = CType(resources.GetObject("barButtonItemCriteriaSetting.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVlastnik
+        '
+        Me.BarButtonItemVlastnik.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVlastnik.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemPrehladDatSnap
+        '
+        Me.BarButtonItemPrehladDatSnap.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPrehladDatSnap.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemDash
+        '
+        Me.BarButtonItemDash.ImageOptions.Image = CType(resources.GetObject("BarButtonItemDash.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemDash.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemDash.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemKategorie
+        '
+        Me.BarButtonItemKategorie.ImageOptions.Image = CType(resources.GetObject("BarButtonItemKategorie.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemNastavenia
+        '
+        Me.BarButtonItemNastavenia.ImageOptions.Image = CType(resources.GetObject("BarButtonItemNastavenia.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemNastavenia.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemNastavenia.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'barEditItemSposob1
+        '
+        Me.barEditItemSposob1.ImageOptions.Image = CType(resources.GetObject("barEditItemSposob1.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarSubItemFunkcieBase
+        '
+        Me.BarSubItemFunkcieBase.ImageOptions.Image = CType(resources.GetObject("BarSubItemFunkcieBase.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarSubItemFunkcieBase.ImageOptions.LargeImage = CType(resources.GetObject("BarSubItemFunkcieBase.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemPrezeranie
+        '
+        Me.BarButtonItemPrezeranie.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPrezeranie.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemPrezeranie.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemPrezeranie.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarCheckItemQuickSearch
+        '
+        Me.BarCheckItemQuickSearch.ImageOptions.Image = CType(resources.GetObject("BarCheckItemQuickSearch.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarCheckItemQuickSearch.ImageOptions.LargeImage = CType(resources.GetObject("BarCheckItemQuickSearch.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemMenu
+        '
+        Me.BarButtonItemMenu.ItemAppearance.Normal.FontSizeDelta = CType(resources.GetObject("BarButtonItemMenu.ItemAppearance.Normal.FontSizeDelta"), Integer)
+        Me.BarButtonItemMenu.ItemAppearance.Normal.Options.UseFont = True
+        '
+        'BarSubItemServisneNastroje
+        '
+        Me.BarSubItemServisneNastroje.ImageOptions.Image = CType(resources.GetObject("BarSubItemServisneNastroje.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarSubItemServisneNastroje.ImageOptions.LargeImage = CType(resources.GetObject("BarSubItemServisneNastroje.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemZamknutDoklad
+        '
+        Me.BarButtonItemZamknutDoklad.ImageOptions.Image = CType(resources.GetObject("BarButtonItemZamknutDoklad.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemOdomknutDoklad
+        '
+        Me.BarButtonItemOdomknutDoklad.ImageOptions.Image = CType(resources.GetObject("BarButtonItemOdomknutDoklad.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemIkonaKopia
+        '
+        Me.BarButtonItemIkonaKopia.ImageOptions.Image = CType(resources.GetObject("BarButtonItemIkonaKopia.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'btnNahladHtml
+        '
+        resources.ApplyResources(Me.btnNahladHtml, "btnNahladHtml")
+        Me.btnNahladHtml.Id = 122
+        Me.btnNahladHtml.ImageOptions.Image = My.Resources.Resources.Peppol_Logo_16x16
+        Me.btnNahladHtml.Name = "btnNahladHtml"
+        '
+        'btnOtvoritXml
+        '
+        resources.ApplyResources(Me.btnOtvoritXml, "btnOtvoritXml")
+        Me.btnOtvoritXml.Id = 123
+        Me.btnOtvoritXml.ImageOptions.Image = My.Resources.Resources.Peppol_Logo_16x16
+        Me.btnOtvoritXml.Name = "btnOtvoritXml"
+        '
+        'btnOtvorSunDokl
+        '
+        resources.ApplyResources(Me.btnOtvorSunDokl, "btnOtvorSunDokl")
+        Me.btnOtvorSunDokl.Id = 124
+        Me.btnOtvorSunDokl.ImageOptions.Image = My.Resources.Resources.faktury
+        Me.btnOtvorSunDokl.Name = "btnOtvorSunDokl"
+        '
+        'btnXmlPrilohy
+        '
+        resources.ApplyResources(Me.btnXmlPrilohy, "btnXmlPrilohy")
+        Me.btnXmlPrilohy.Id = 125
+        Me.btnXmlPrilohy.ImageOptions.Image = My.Resources.Resources.Paper_Clip
+        Me.btnXmlPrilohy.Name = "btnXmlPrilohy"
+        '
+        'btnMainOdoslatAleboStiahnut
+        '
+        resources.ApplyResources(Me.btnMainOdoslatAleboStiahnut, "btnMainOdoslatAleboStiahnut")
+        Me.btnMainOdoslatAleboStiahnut.Id = 126
+        Me.btnMainOdoslatAleboStiahnut.ImageOptions.Image = My.Resources.Resources.Peppol_Logo_16x16
+        Me.btnMainOdoslatAleboStiahnut.Name = "btnMainOdoslatAleboStiahnut"
+        '
+        'btnImportovatDoFD
+        '
+        resources.ApplyResources(Me.btnImportovatDoFD, "btnImportovatDoFD")
+        Me.btnImportovatDoFD.Id = 127
+        Me.btnImportovatDoFD.ImageOptions.Image = My.Resources.Resources.pefa
+        Me.btnImportovatDoFD.Name = "btnImportovatDoFD"
+        '
+        'uPanelGridEFakturyOdoslanePrijate
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.Name = "uPanelGridEFakturyOdoslanePrijate"
+        CType(Me.BarManagerGrid, ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl, ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuGrid, ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView, ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuMail, ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuNovyCopy, ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents btnNahladHtml As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnOtvoritXml As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnOtvorSunDokl As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnXmlPrilohy As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMainOdoslatAleboStiahnut As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImportovatDoFD As DevExpress.XtraBars.BarButtonItem
+End Class
+End Namespace

@@ -1,0 +1,252 @@
+Namespace EcoSun.Win.Fenrevel
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class uPanelGridKartaPohyby
+    Inherits ObneDor.Fw.Win.uPanelGrid
+
+    'Component overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Component Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Component Designer
+    'It can be modified using the Component Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(uPanelGridKartaPohyby))
+        Me.Bar1 = New DevExpress.XtraBars.Bar()
+        Me.BarEditItemFA = New DevExpress.XtraBars.BarEditItem()
+        Me.RepositoryItemCheckEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit()
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemCheckEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BarManagerGrid
+        '
+        Me.BarManagerGrid.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.Bar1})
+        Me.BarManagerGrid.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarEditItemFA})
+        Me.BarManagerGrid.MaxItemId = 106
+        Me.BarManagerGrid.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemCheckEdit1})
+        '
+        'BarHlavny
+        '
+        Me.BarHlavny.DockRow = 0
+        Me.BarHlavny.OptionsBar.AllowQuickCustomization = False
+        Me.BarHlavny.OptionsBar.DisableClose = True
+        Me.BarHlavny.OptionsBar.DisableCustomization = True
+        Me.BarHlavny.OptionsBar.DrawBorder = False
+        Me.BarHlavny.OptionsBar.DrawDragBorder = False
+        Me.BarHlavny.OptionsBar.UseWholeRow = True
+        '
+        'BarStatic
+        '
+        Me.BarStatic.OptionsBar.AllowQuickCustomization = False
+        Me.BarStatic.OptionsBar.DrawBorder = False
+        Me.BarStatic.OptionsBar.DrawDragBorder = False
+        Me.BarStatic.OptionsBar.UseWholeRow = True
+        '
+        'GridControl
+        '
+        Me.GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridControl.EmbeddedNavigator.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.GridControl.EmbeddedNavigator.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.GridControl.EmbeddedNavigator.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.GridControl.EmbeddedNavigator.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.GridControl.EmbeddedNavigator.TextLocation = DevExpress.XtraEditors.NavigatorButtonsTextLocation.Center
+        Me.GridControl.EmbeddedNavigator.ToolTipIconType = DevExpress.Utils.ToolTipIconType.None
+        Me.GridControl.Location = New System.Drawing.Point(0, 108)
+        Me.GridControl.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
+        Me.GridControl.Size = New System.Drawing.Size(1106, 371)
+        '
+        'BarButtonItemPohladyUlozitAktualny
+        '
+        Me.BarButtonItemPohladyUlozitAktualny.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPohladyUlozitAktualny.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'Bar2
+        '
+        Me.Bar2.DockRow = 1
+        '
+        'BarSubItemTlac
+        '
+        Me.BarSubItemTlac.ImageOptions.Image = CType(resources.GetObject("BarSubItemTlac.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVyber1
+        '
+        Me.BarButtonItemVyber1.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVyber1.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemVyber1.ItemAppearance.Normal.FontStyleDelta = System.Drawing.FontStyle.Bold
+        Me.BarButtonItemVyber1.ItemAppearance.Normal.Options.UseFont = True
+        '
+        'BarSubItemZaznam
+        '
+        Me.BarSubItemZaznam.ImageOptions.Image = CType(resources.GetObject("BarSubItemZaznam.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarSubItemTabulka
+        '
+        Me.BarSubItemTabulka.ImageOptions.Image = CType(resources.GetObject("BarSubItemTabulka.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'GridView
+        '
+        Me.GridView.DetailHeight = 530
+        Me.GridView.FixedLineWidth = 3
+        Me.GridView.OptionsHint.ShowCellHints = False
+        Me.GridView.OptionsHint.ShowFooterHints = False
+        Me.GridView.OptionsView.ShowGroupPanel = False
+        '
+        'BarSubItemDalsie
+        '
+        Me.BarSubItemDalsie.ImageOptions.Image = CType(resources.GetObject("BarSubItemDalsie.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVymaz
+        '
+        Me.BarButtonItemVymaz.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVymaz.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemRefresh
+        '
+        Me.BarButtonItemRefresh.ImageOptions.Image = CType(resources.GetObject("BarButtonItemRefresh.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarCheckItemFilter
+        '
+        Me.BarCheckItemFilter.ImageOptions.Image = CType(resources.GetObject("BarCheckItemFilter.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemFind
+        '
+        Me.BarButtonItemFind.ImageOptions.Image = CType(resources.GetObject("BarButtonItemFind.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemNovy
+        '
+        Me.BarButtonItemNovy.ImageOptions.Image = CType(resources.GetObject("BarButtonItemNovy.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemOprava
+        '
+        Me.BarButtonItemOprava.ImageOptions.Image = CType(resources.GetObject("BarButtonItemOprava.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemPivot
+        '
+        Me.BarButtonItemPivot.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPivot.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemExportExcel
+        '
+        Me.BarButtonItemExportExcel.ImageOptions.Image = CType(resources.GetObject("BarButtonItemExportExcel.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemStromObjektu
+        '
+        Me.BarButtonItemStromObjektu.ImageOptions.Image = CType(resources.GetObject("BarButtonItemStromObjektu.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemHromadnaZmena
+        '
+        Me.BarButtonItemHromadnaZmena.ImageOptions.Image = CType(resources.GetObject("BarButtonItemHromadnaZmena.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemMail
+        '
+        Me.BarButtonItemMail.ImageOptions.Image = CType(resources.GetObject("BarButtonItemMail.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'barButtonItemCriteriaSetting
+        '
+        Me.barButtonItemCriteriaSetting.ImageOptions.Image = CType(resources.GetObject("barButtonItemCriteriaSetting.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVlastnik
+        '
+        Me.BarButtonItemVlastnik.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVlastnik.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemPrehladDatSnap
+        '
+        Me.BarButtonItemPrehladDatSnap.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPrehladDatSnap.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemDash
+        '
+        Me.BarButtonItemDash.ImageOptions.Image = CType(resources.GetObject("BarButtonItemDash.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemDash.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemDash.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemKategorie
+        '
+        Me.BarButtonItemKategorie.ImageOptions.Image = CType(resources.GetObject("BarButtonItemKategorie.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemNastavenia
+        '
+        Me.BarButtonItemNastavenia.ImageOptions.Image = CType(resources.GetObject("BarButtonItemNastavenia.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemNastavenia.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemNastavenia.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'barEditItemSposob1
+        '
+        Me.barEditItemSposob1.ImageOptions.Image = CType(resources.GetObject("barEditItemSposob1.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarSubItemFunkcieBase
+        '
+        Me.BarSubItemFunkcieBase.ImageOptions.Image = CType(resources.GetObject("BarSubItemFunkcieBase.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarSubItemFunkcieBase.ImageOptions.LargeImage = CType(resources.GetObject("BarSubItemFunkcieBase.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarCheckItemQuickSearch
+        '
+        Me.BarCheckItemQuickSearch.ImageOptions.Image = CType(resources.GetObject("BarCheckItemQuickSearch.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarCheckItemQuickSearch.ImageOptions.LargeImage = CType(resources.GetObject("BarCheckItemQuickSearch.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarSubItemServisneNastroje
+        '
+        Me.BarSubItemServisneNastroje.ImageOptions.Image = CType(resources.GetObject("BarSubItemServisneNastroje.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarSubItemServisneNastroje.ImageOptions.LargeImage = CType(resources.GetObject("BarSubItemServisneNastroje.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'Bar1
+        '
+        Me.Bar1.BarName = "Custom 6"
+        Me.Bar1.DockCol = 0
+        Me.Bar1.DockRow = 2
+        Me.Bar1.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.Bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(CType((DevExpress.XtraBars.BarLinkUserDefines.PaintStyle Or DevExpress.XtraBars.BarLinkUserDefines.Width), DevExpress.XtraBars.BarLinkUserDefines), Me.BarEditItemFA, "", False, True, True, 285, Nothing, DevExpress.XtraBars.BarItemPaintStyle.Standard)})
+        Me.Bar1.OptionsBar.AllowQuickCustomization = False
+        Me.Bar1.OptionsBar.DisableClose = True
+        Me.Bar1.OptionsBar.DisableCustomization = True
+        Me.Bar1.OptionsBar.DrawDragBorder = False
+        Me.Bar1.OptionsBar.UseWholeRow = True
+        Me.Bar1.Text = "Custom 6"
+        '
+        'BarEditItemFA
+        '
+        Me.BarEditItemFA.Edit = Me.RepositoryItemCheckEdit1
+        Me.BarEditItemFA.Id = 105
+        Me.BarEditItemFA.Name = "BarEditItemFA"
+        '
+        'RepositoryItemCheckEdit1
+        '
+        Me.RepositoryItemCheckEdit1.AutoHeight = False
+        Me.RepositoryItemCheckEdit1.Caption = "Zobraziť aj neskladové doklady"
+        Me.RepositoryItemCheckEdit1.GlyphAlignment = DevExpress.Utils.HorzAlignment.[Default]
+        Me.RepositoryItemCheckEdit1.Name = "RepositoryItemCheckEdit1"
+        '
+        'uPanelGridKartaPohyby
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
+        Me.Name = "uPanelGridKartaPohyby"
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemCheckEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents BarEditItemFA As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+
+End Class
+End Namespace

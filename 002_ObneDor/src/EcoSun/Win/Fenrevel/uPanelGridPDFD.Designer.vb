@@ -1,0 +1,356 @@
+Namespace EcoSun.Win.Fenrevel
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class uPanelGridPDFD
+    Inherits ObneDor.Fw.Win.uPanelGrid
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(uPanelGridPDFD))
+        Me.BarButtonItemTlacFA = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemDokladPrecislovanie = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemUhrada = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemSaldo = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarHeaderItem1 = New DevExpress.XtraBars.BarHeaderItem()
+        Me.BarHeaderItem2 = New DevExpress.XtraBars.BarHeaderItem()
+        Me.BarHeaderItem3 = New DevExpress.XtraBars.BarHeaderItem()
+        Me.BarButtonItemPartner = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemServisOprava = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItem1 = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnStiahnutEFakturyDoPrijatych = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnNaimportovatEfakturaXmlDoPrijatych = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarHeaderItemEFaktura = New DevExpress.XtraBars.BarHeaderItem()
+        Me.btnStiahnutPrijateANaimportovatEfaktury = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnImportovatStiahnuteEFakturyDoFaktur = New DevExpress.XtraBars.BarButtonItem()
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BarManagerGrid
+        '
+        Me.BarManagerGrid.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonItemTlacFA, Me.BarButtonItemDokladPrecislovanie, Me.BarButtonItemUhrada, Me.BarButtonItemSaldo, Me.BarHeaderItem1, Me.BarHeaderItem2, Me.BarHeaderItem3, Me.BarButtonItemPartner, Me.BarButtonItemServisOprava, Me.BarButtonItem1, Me.btnStiahnutEFakturyDoPrijatych, Me.btnNaimportovatEfakturaXmlDoPrijatych, Me.BarHeaderItemEFaktura, Me.btnStiahnutPrijateANaimportovatEfaktury, Me.btnImportovatStiahnuteEFakturyDoFaktur})
+        Me.BarManagerGrid.MaxItemId = 51
+        '
+        'BarHlavny
+        '
+        Me.BarHlavny.DockRow = 0
+        Me.BarHlavny.OptionsBar.AllowQuickCustomization = False
+        Me.BarHlavny.OptionsBar.DisableClose = True
+        Me.BarHlavny.OptionsBar.DisableCustomization = True
+        Me.BarHlavny.OptionsBar.DrawBorder = False
+        Me.BarHlavny.OptionsBar.DrawDragBorder = False
+        Me.BarHlavny.OptionsBar.UseWholeRow = True
+        '
+        'BarStatic
+        '
+        Me.BarStatic.OptionsBar.AllowQuickCustomization = False
+        Me.BarStatic.OptionsBar.DrawBorder = False
+        Me.BarStatic.OptionsBar.DrawDragBorder = False
+        Me.BarStatic.OptionsBar.UseWholeRow = True
+        '
+        'GridControl
+        '
+        Me.GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip = CType(resources.GetObject("GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip"), DevExpress.Utils.DefaultBoolean)
+        Me.GridControl.EmbeddedNavigator.Anchor = CType(resources.GetObject("GridControl.EmbeddedNavigator.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.GridControl.EmbeddedNavigator.BackgroundImageLayout = CType(resources.GetObject("GridControl.EmbeddedNavigator.BackgroundImageLayout"), System.Windows.Forms.ImageLayout)
+        Me.GridControl.EmbeddedNavigator.ImeMode = CType(resources.GetObject("GridControl.EmbeddedNavigator.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.GridControl.EmbeddedNavigator.TextLocation = CType(resources.GetObject("GridControl.EmbeddedNavigator.TextLocation"), DevExpress.XtraEditors.NavigatorButtonsTextLocation)
+        Me.GridControl.EmbeddedNavigator.ToolTipIconType = CType(resources.GetObject("GridControl.EmbeddedNavigator.ToolTipIconType"), DevExpress.Utils.ToolTipIconType)
+        resources.ApplyResources(Me.GridControl, "GridControl")
+        '
+        'BarButtonItemPohladyUlozitAktualny
+        '
+        Me.BarButtonItemPohladyUlozitAktualny.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPohladyUlozitAktualny.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'Bar2
+        '
+        Me.Bar2.DockRow = 1
+        '
+        'BarSubItemTlac
+        '
+        Me.BarSubItemTlac.ImageOptions.Image = CType(resources.GetObject("BarSubItemTlac.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVyber1
+        '
+        Me.BarButtonItemVyber1.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVyber1.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemVyber1.ItemAppearance.Normal.FontStyleDelta = CType(resources.GetObject("BarButtonItemVyber1.ItemAppearance.Normal.FontStyleDelta"), System.Drawing.FontStyle)
+        Me.BarButtonItemVyber1.ItemAppearance.Normal.Options.UseFont = True
+        '
+        'BarSubItemZaznam
+        '
+        Me.BarSubItemZaznam.ImageOptions.Image = CType(resources.GetObject("BarSubItemZaznam.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarSubItemTabulka
+        '
+        Me.BarSubItemTabulka.ImageOptions.Image = CType(resources.GetObject("BarSubItemTabulka.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'GridView
+        '
+        Me.GridView.OptionsHint.ShowCellHints = False
+        Me.GridView.OptionsHint.ShowFooterHints = False
+        Me.GridView.OptionsView.ShowGroupPanel = False
+        '
+        'BarSubItemDalsie
+        '
+        Me.BarSubItemDalsie.ImageOptions.Image = CType(resources.GetObject("BarSubItemDalsie.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVymaz
+        '
+        Me.BarButtonItemVymaz.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVymaz.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemRefresh
+        '
+        Me.BarButtonItemRefresh.ImageOptions.Image = CType(resources.GetObject("BarButtonItemRefresh.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarCheckItemFilter
+        '
+        Me.BarCheckItemFilter.ImageOptions.Image = CType(resources.GetObject("BarCheckItemFilter.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemFind
+        '
+        Me.BarButtonItemFind.ImageOptions.Image = CType(resources.GetObject("BarButtonItemFind.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemNovy
+        '
+        Me.BarButtonItemNovy.ImageOptions.Image = CType(resources.GetObject("BarButtonItemNovy.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemOprava
+        '
+        Me.BarButtonItemOprava.ImageOptions.Image = CType(resources.GetObject("BarButtonItemOprava.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemPivot
+        '
+        Me.BarButtonItemPivot.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPivot.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemExportExcel
+        '
+        Me.BarButtonItemExportExcel.ImageOptions.Image = CType(resources.GetObject("BarButtonItemExportExcel.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemStromObjektu
+        '
+        Me.BarButtonItemStromObjektu.ImageOptions.Image = CType(resources.GetObject("BarButtonItemStromObjektu.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemCopy
+        '
+        Me.BarButtonItemCopy.ImageOptions.Image = CType(resources.GetObject("BarButtonItemCopy.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemHromadnaZmena
+        '
+        Me.BarButtonItemHromadnaZmena.ImageOptions.Image = CType(resources.GetObject("BarButtonItemHromadnaZmena.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemMail
+        '
+        Me.BarButtonItemMail.ImageOptions.Image = CType(resources.GetObject("BarButtonItemMail.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'barButtonItemCriteriaSetting
+        '
+        Me.barButtonItemCriteriaSetting.ImageOptions.Image = CType(resources.GetObject("barButtonItemCriteriaSetting.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVlastnik
+        '
+        Me.BarButtonItemVlastnik.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVlastnik.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemPrehladDatSnap
+        '
+        Me.BarButtonItemPrehladDatSnap.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPrehladDatSnap.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemDash
+        '
+        Me.BarButtonItemDash.ImageOptions.Image = CType(resources.GetObject("BarButtonItemDash.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemDash.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemDash.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemKategorie
+        '
+        Me.BarButtonItemKategorie.ImageOptions.Image = CType(resources.GetObject("BarButtonItemKategorie.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemNastavenia
+        '
+        Me.BarButtonItemNastavenia.ImageOptions.Image = CType(resources.GetObject("BarButtonItemNastavenia.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemNastavenia.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemNastavenia.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'barEditItemSposob1
+        '
+        Me.barEditItemSposob1.ImageOptions.Image = CType(resources.GetObject("barEditItemSposob1.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarSubItemFunkcieBase
+        '
+        Me.BarSubItemFunkcieBase.ImageOptions.Image = CType(resources.GetObject("BarSubItemFunkcieBase.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarSubItemFunkcieBase.ImageOptions.LargeImage = CType(resources.GetObject("BarSubItemFunkcieBase.ImageOptions.LargeImage"), System.Drawing.Image)
+        Me.BarSubItemFunkcieBase.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarHeaderItem1), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemUhrada), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemSaldo), New DevExpress.XtraBars.LinkPersistInfo(Me.BarHeaderItem3), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemPartner), New DevExpress.XtraBars.LinkPersistInfo(Me.BarHeaderItemEFaktura), New DevExpress.XtraBars.LinkPersistInfo(Me.btnStiahnutEFakturyDoPrijatych), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNaimportovatEfakturaXmlDoPrijatych), New DevExpress.XtraBars.LinkPersistInfo(Me.btnStiahnutPrijateANaimportovatEfaktury), New DevExpress.XtraBars.LinkPersistInfo(Me.btnImportovatStiahnuteEFakturyDoFaktur), New DevExpress.XtraBars.LinkPersistInfo(Me.BarHeaderItem2), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemDokladPrecislovanie), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem1)})
+        '
+        'BarButtonItemPrezeranie
+        '
+        Me.BarButtonItemPrezeranie.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPrezeranie.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemPrezeranie.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemPrezeranie.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarCheckItemQuickSearch
+        '
+        Me.BarCheckItemQuickSearch.ImageOptions.Image = CType(resources.GetObject("BarCheckItemQuickSearch.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarCheckItemQuickSearch.ImageOptions.LargeImage = CType(resources.GetObject("BarCheckItemQuickSearch.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemMenu
+        '
+        Me.BarButtonItemMenu.ItemAppearance.Normal.FontSizeDelta = CType(resources.GetObject("BarButtonItemMenu.ItemAppearance.Normal.FontSizeDelta"), Integer)
+        Me.BarButtonItemMenu.ItemAppearance.Normal.Options.UseFont = True
+        '
+        'BarSubItemServisneNastroje
+        '
+        Me.BarSubItemServisneNastroje.ImageOptions.Image = CType(resources.GetObject("BarSubItemServisneNastroje.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarSubItemServisneNastroje.ImageOptions.LargeImage = CType(resources.GetObject("BarSubItemServisneNastroje.ImageOptions.LargeImage"), System.Drawing.Image)
+        Me.BarSubItemServisneNastroje.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemServisOprava)})
+        '
+        'BarButtonItemZamknutDoklad
+        '
+        Me.BarButtonItemZamknutDoklad.ImageOptions.Image = CType(resources.GetObject("BarButtonItemZamknutDoklad.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemOdomknutDoklad
+        '
+        Me.BarButtonItemOdomknutDoklad.ImageOptions.Image = CType(resources.GetObject("BarButtonItemOdomknutDoklad.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemIkonaKopia
+        '
+        Me.BarButtonItemIkonaKopia.ImageOptions.Image = CType(resources.GetObject("BarButtonItemIkonaKopia.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemTlacFA
+        '
+        resources.ApplyResources(Me.BarButtonItemTlacFA, "BarButtonItemTlacFA")
+        Me.BarButtonItemTlacFA.Id = 32
+        Me.BarButtonItemTlacFA.Name = "BarButtonItemTlacFA"
+        '
+        'BarButtonItemDokladPrecislovanie
+        '
+        resources.ApplyResources(Me.BarButtonItemDokladPrecislovanie, "BarButtonItemDokladPrecislovanie")
+        Me.BarButtonItemDokladPrecislovanie.Id = 37
+        Me.BarButtonItemDokladPrecislovanie.Name = "BarButtonItemDokladPrecislovanie"
+        '
+        'BarButtonItemUhrada
+        '
+        resources.ApplyResources(Me.BarButtonItemUhrada, "BarButtonItemUhrada")
+        Me.BarButtonItemUhrada.Id = 38
+        Me.BarButtonItemUhrada.Name = "BarButtonItemUhrada"
+        '
+        'BarButtonItemSaldo
+        '
+        resources.ApplyResources(Me.BarButtonItemSaldo, "BarButtonItemSaldo")
+        Me.BarButtonItemSaldo.Id = 39
+        Me.BarButtonItemSaldo.Name = "BarButtonItemSaldo"
+        '
+        'BarHeaderItem1
+        '
+        resources.ApplyResources(Me.BarHeaderItem1, "BarHeaderItem1")
+        Me.BarHeaderItem1.Id = 40
+        Me.BarHeaderItem1.Name = "BarHeaderItem1"
+        '
+        'BarHeaderItem2
+        '
+        resources.ApplyResources(Me.BarHeaderItem2, "BarHeaderItem2")
+        Me.BarHeaderItem2.Id = 41
+        Me.BarHeaderItem2.Name = "BarHeaderItem2"
+        '
+        'BarHeaderItem3
+        '
+        resources.ApplyResources(Me.BarHeaderItem3, "BarHeaderItem3")
+        Me.BarHeaderItem3.Id = 42
+        Me.BarHeaderItem3.Name = "BarHeaderItem3"
+        '
+        'BarButtonItemPartner
+        '
+        resources.ApplyResources(Me.BarButtonItemPartner, "BarButtonItemPartner")
+        Me.BarButtonItemPartner.Id = 43
+        Me.BarButtonItemPartner.Name = "BarButtonItemPartner"
+        Me.BarButtonItemPartner.ShowItemShortcut = DevExpress.Utils.DefaultBoolean.[True]
+        '
+        'BarButtonItemServisOprava
+        '
+        resources.ApplyResources(Me.BarButtonItemServisOprava, "BarButtonItemServisOprava")
+        Me.BarButtonItemServisOprava.Id = 44
+        Me.BarButtonItemServisOprava.Name = "BarButtonItemServisOprava"
+        '
+        'BarButtonItem1
+        '
+        resources.ApplyResources(Me.BarButtonItem1, "BarButtonItem1")
+        Me.BarButtonItem1.Id = 45
+        Me.BarButtonItem1.Name = "BarButtonItem1"
+        '
+        'btnStiahnutEFakturyDoPrijatych
+        '
+        resources.ApplyResources(Me.btnStiahnutEFakturyDoPrijatych, "btnStiahnutEFakturyDoPrijatych")
+        Me.btnStiahnutEFakturyDoPrijatych.Id = 46
+        Me.btnStiahnutEFakturyDoPrijatych.ImageOptions.Image = My.Resources.Resources.Peppol_Logo_16x16
+        Me.btnStiahnutEFakturyDoPrijatych.Name = "btnStiahnutEFakturyDoPrijatych"
+        '
+        'btnNaimportovatEfakturaXmlDoPrijatych
+        '
+        resources.ApplyResources(Me.btnNaimportovatEfakturaXmlDoPrijatych, "btnNaimportovatEfakturaXmlDoPrijatych")
+        Me.btnNaimportovatEfakturaXmlDoPrijatych.Id = 47
+        Me.btnNaimportovatEfakturaXmlDoPrijatych.Name = "btnNaimportovatEfakturaXmlDoPrijatych"
+        '
+        'BarHeaderItemEFaktura
+        '
+        resources.ApplyResources(Me.BarHeaderItemEFaktura, "BarHeaderItemEFaktura")
+        Me.BarHeaderItemEFaktura.Id = 48
+        Me.BarHeaderItemEFaktura.Name = "BarHeaderItemEFaktura"
+        '
+        'btnStiahnutPrijateANaimportovatEfaktury
+        '
+        resources.ApplyResources(Me.btnStiahnutPrijateANaimportovatEfaktury, "btnStiahnutPrijateANaimportovatEfaktury")
+        Me.btnStiahnutPrijateANaimportovatEfaktury.Id = 49
+        Me.btnStiahnutPrijateANaimportovatEfaktury.ImageOptions.Image = My.Resources.Resources.peppol_pefa_16x16
+        Me.btnStiahnutPrijateANaimportovatEfaktury.Name = "btnStiahnutPrijateANaimportovatEfaktury"
+        '
+        'btnImportovatStiahnuteEFakturyDoFaktur
+        '
+        resources.ApplyResources(Me.btnImportovatStiahnuteEFakturyDoFaktur, "btnImportovatStiahnuteEFakturyDoFaktur")
+        Me.btnImportovatStiahnuteEFakturyDoFaktur.Id = 50
+        Me.btnImportovatStiahnuteEFakturyDoFaktur.ImageOptions.Image = My.Resources.Resources.pefa
+        Me.btnImportovatStiahnuteEFakturyDoFaktur.Name = "btnImportovatStiahnuteEFakturyDoFaktur"
+        '
+        'uPanelGridPDFD
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.Name = "uPanelGridPDFD"
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents BarButtonItemTlacFA As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemDokladPrecislovanie As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemUhrada As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemSaldo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarHeaderItem1 As DevExpress.XtraBars.BarHeaderItem
+    Friend WithEvents BarHeaderItem2 As DevExpress.XtraBars.BarHeaderItem
+    Friend WithEvents BarHeaderItem3 As DevExpress.XtraBars.BarHeaderItem
+    Friend WithEvents BarButtonItemPartner As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemServisOprava As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnStiahnutEFakturyDoPrijatych As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnNaimportovatEfakturaXmlDoPrijatych As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarHeaderItemEFaktura As DevExpress.XtraBars.BarHeaderItem
+    Friend WithEvents btnStiahnutPrijateANaimportovatEfaktury As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImportovatStiahnuteEFakturyDoFaktur As DevExpress.XtraBars.BarButtonItem
+End Class
+End Namespace

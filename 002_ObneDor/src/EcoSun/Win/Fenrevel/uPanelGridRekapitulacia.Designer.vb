@@ -1,0 +1,351 @@
+Namespace EcoSun.Win.Fenrevel
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class uPanelGridRekapitulacia
+    Inherits ObneDor.Fw.Win.uPanelGrid
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(uPanelGridRekapitulacia))
+        Me.BarButtonItemTlacFA = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemRekapitulacia = New DevExpress.XtraBars.BarButtonItem()
+        Me.RepositoryItemCheckedComboBoxEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit()
+        Me.BarFilter = New DevExpress.XtraBars.Bar()
+        Me.BarEditItemTypKarty = New DevExpress.XtraBars.BarEditItem()
+        Me.RepositoryItemCheckedComboBoxEdit2 = New DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit()
+        Me.BarEditItemObd = New DevExpress.XtraBars.BarEditItem()
+        Me.RepositoryItemLookUpEditObd = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit()
+        Me.BarButtonItemZobrazitPrehlady = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemZobrazitPrehlad = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemZobrazitPriemCeny = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemZobrazitPohybyAdv = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemZobrazitStavyPoSkladoch = New DevExpress.XtraBars.BarButtonItem()
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemCheckedComboBoxEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemCheckedComboBoxEdit2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemLookUpEditObd, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BarManagerGrid
+        '
+        Me.BarManagerGrid.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.BarFilter})
+        Me.BarManagerGrid.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonItemTlacFA, Me.BarButtonItemRekapitulacia, Me.BarEditItemTypKarty, Me.BarEditItemObd, Me.BarButtonItemZobrazitPrehlady, Me.BarButtonItemZobrazitPrehlad, Me.BarButtonItemZobrazitPriemCeny, Me.BarButtonItemZobrazitPohybyAdv, Me.BarButtonItemZobrazitStavyPoSkladoch})
+        Me.BarManagerGrid.MaxItemId = 44
+        Me.BarManagerGrid.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemCheckedComboBoxEdit1, Me.RepositoryItemCheckedComboBoxEdit2, Me.RepositoryItemLookUpEditObd})
+        '
+        'BarHlavny
+        '
+        Me.BarHlavny.DockRow = 0
+        Me.BarHlavny.OptionsBar.AllowQuickCustomization = False
+        Me.BarHlavny.OptionsBar.DisableClose = True
+        Me.BarHlavny.OptionsBar.DisableCustomization = True
+        Me.BarHlavny.OptionsBar.DrawBorder = False
+        Me.BarHlavny.OptionsBar.DrawDragBorder = False
+        Me.BarHlavny.OptionsBar.UseWholeRow = True
+        '
+        'BarStatic
+        '
+        Me.BarStatic.OptionsBar.AllowQuickCustomization = False
+        Me.BarStatic.OptionsBar.DrawBorder = False
+        Me.BarStatic.OptionsBar.DrawDragBorder = False
+        Me.BarStatic.OptionsBar.UseWholeRow = True
+        '
+        'GridControl
+        '
+        Me.GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip = CType(resources.GetObject("GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip"), DevExpress.Utils.DefaultBoolean)
+        Me.GridControl.EmbeddedNavigator.Anchor = CType(resources.GetObject("GridControl.EmbeddedNavigator.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.GridControl.EmbeddedNavigator.BackgroundImageLayout = CType(resources.GetObject("GridControl.EmbeddedNavigator.BackgroundImageLayout"), System.Windows.Forms.ImageLayout)
+        Me.GridControl.EmbeddedNavigator.ImeMode = CType(resources.GetObject("GridControl.EmbeddedNavigator.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.GridControl.EmbeddedNavigator.Margin = CType(resources.GetObject("GridControl.EmbeddedNavigator.Margin"), System.Windows.Forms.Padding)
+        Me.GridControl.EmbeddedNavigator.TextLocation = CType(resources.GetObject("GridControl.EmbeddedNavigator.TextLocation"), DevExpress.XtraEditors.NavigatorButtonsTextLocation)
+        Me.GridControl.EmbeddedNavigator.ToolTipIconType = CType(resources.GetObject("GridControl.EmbeddedNavigator.ToolTipIconType"), DevExpress.Utils.ToolTipIconType)
+        resources.ApplyResources(Me.GridControl, "GridControl")
+        '
+        'BarButtonItemPohladyUlozitAktualny
+        '
+        Me.BarButtonItemPohladyUlozitAktualny.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPohladyUlozitAktualny.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'Bar2
+        '
+        Me.Bar2.DockRow = 1
+        '
+        'BarSubItemTlac
+        '
+        Me.BarSubItemTlac.ImageOptions.Image = CType(resources.GetObject("BarSubItemTlac.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVyber1
+        '
+        Me.BarButtonItemVyber1.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVyber1.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemVyber1.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemVyber1.ImageOptions.LargeImage"), System.Drawing.Image)
+        Me.BarButtonItemVyber1.ItemAppearance.Normal.FontStyleDelta = CType(resources.GetObject("BarButtonItemVyber1.ItemAppearance.Normal.FontStyleDelta"), System.Drawing.FontStyle)
+        Me.BarButtonItemVyber1.ItemAppearance.Normal.Options.UseFont = True
+        '
+        'BarSubItemZaznam
+        '
+        Me.BarSubItemZaznam.ImageOptions.Image = CType(resources.GetObject("BarSubItemZaznam.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarSubItemTabulka
+        '
+        Me.BarSubItemTabulka.ImageOptions.Image = CType(resources.GetObject("BarSubItemTabulka.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'GridView
+        '
+        Me.GridView.OptionsHint.ShowCellHints = False
+        Me.GridView.OptionsHint.ShowFooterHints = False
+        Me.GridView.OptionsView.ShowGroupPanel = False
+        '
+        'BarSubItemDalsie
+        '
+        Me.BarSubItemDalsie.ImageOptions.Image = CType(resources.GetObject("BarSubItemDalsie.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVymaz
+        '
+        Me.BarButtonItemVymaz.Enabled = False
+        Me.BarButtonItemVymaz.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVymaz.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemRefresh
+        '
+        Me.BarButtonItemRefresh.ImageOptions.Image = CType(resources.GetObject("BarButtonItemRefresh.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarCheckItemFilter
+        '
+        Me.BarCheckItemFilter.ImageOptions.Image = CType(resources.GetObject("BarCheckItemFilter.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemFind
+        '
+        Me.BarButtonItemFind.ImageOptions.Image = CType(resources.GetObject("BarButtonItemFind.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemNovy
+        '
+        Me.BarButtonItemNovy.ImageOptions.Image = CType(resources.GetObject("BarButtonItemNovy.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemOprava
+        '
+        Me.BarButtonItemOprava.Enabled = False
+        Me.BarButtonItemOprava.ImageOptions.Image = CType(resources.GetObject("BarButtonItemOprava.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemPivot
+        '
+        Me.BarButtonItemPivot.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPivot.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemExportExcel
+        '
+        Me.BarButtonItemExportExcel.ImageOptions.Image = CType(resources.GetObject("BarButtonItemExportExcel.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemStromObjektu
+        '
+        Me.BarButtonItemStromObjektu.ImageOptions.Image = CType(resources.GetObject("BarButtonItemStromObjektu.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemCopy
+        '
+        Me.BarButtonItemCopy.ImageOptions.Image = CType(resources.GetObject("BarButtonItemCopy.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemHromadnaZmena
+        '
+        Me.BarButtonItemHromadnaZmena.ImageOptions.Image = CType(resources.GetObject("BarButtonItemHromadnaZmena.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemMail
+        '
+        Me.BarButtonItemMail.ImageOptions.Image = CType(resources.GetObject("BarButtonItemMail.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'barButtonItemCriteriaSetting
+        '
+        Me.barButtonItemCriteriaSetting.ImageOptions.Image = CType(resources.GetObject("barButtonItemCriteriaSetting.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVlastnik
+        '
+        Me.BarButtonItemVlastnik.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVlastnik.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemPrehladDatSnap
+        '
+        Me.BarButtonItemPrehladDatSnap.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPrehladDatSnap.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemDash
+        '
+        Me.BarButtonItemDash.ImageOptions.Image = CType(resources.GetObject("BarButtonItemDash.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemDash.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemDash.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemKategorie
+        '
+        Me.BarButtonItemKategorie.ImageOptions.Image = CType(resources.GetObject("BarButtonItemKategorie.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemNastavenia
+        '
+        Me.BarButtonItemNastavenia.ImageOptions.Image = CType(resources.GetObject("BarButtonItemNastavenia.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemNastavenia.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemNastavenia.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'barEditItemSposob1
+        '
+        Me.barEditItemSposob1.ImageOptions.Image = CType(resources.GetObject("barEditItemSposob1.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarSubItemFunkcieBase
+        '
+        Me.BarSubItemFunkcieBase.ImageOptions.Image = CType(resources.GetObject("BarSubItemFunkcieBase.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarSubItemFunkcieBase.ImageOptions.LargeImage = CType(resources.GetObject("BarSubItemFunkcieBase.ImageOptions.LargeImage"), System.Drawing.Image)
+        Me.BarSubItemFunkcieBase.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemRekapitulacia), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemZobrazitPrehlady), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemZobrazitPrehlad), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemZobrazitPriemCeny), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemZobrazitPohybyAdv), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemZobrazitStavyPoSkladoch)})
+        '
+        'BarButtonItemPrezeranie
+        '
+        Me.BarButtonItemPrezeranie.Enabled = False
+        Me.BarButtonItemPrezeranie.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPrezeranie.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemPrezeranie.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemPrezeranie.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarCheckItemQuickSearch
+        '
+        Me.BarCheckItemQuickSearch.ImageOptions.Image = CType(resources.GetObject("BarCheckItemQuickSearch.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarCheckItemQuickSearch.ImageOptions.LargeImage = CType(resources.GetObject("BarCheckItemQuickSearch.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemMenu
+        '
+        Me.BarButtonItemMenu.ItemAppearance.Normal.FontSizeDelta = CType(resources.GetObject("BarButtonItemMenu.ItemAppearance.Normal.FontSizeDelta"), Integer)
+        Me.BarButtonItemMenu.ItemAppearance.Normal.Options.UseFont = True
+        '
+        'BarSubItemServisneNastroje
+        '
+        Me.BarSubItemServisneNastroje.ImageOptions.Image = CType(resources.GetObject("BarSubItemServisneNastroje.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarSubItemServisneNastroje.ImageOptions.LargeImage = CType(resources.GetObject("BarSubItemServisneNastroje.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemZamknutDoklad
+        '
+        Me.BarButtonItemZamknutDoklad.ImageOptions.Image = CType(resources.GetObject("BarButtonItemZamknutDoklad.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemOdomknutDoklad
+        '
+        Me.BarButtonItemOdomknutDoklad.ImageOptions.Image = CType(resources.GetObject("BarButtonItemOdomknutDoklad.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemTlacFA
+        '
+        resources.ApplyResources(Me.BarButtonItemTlacFA, "BarButtonItemTlacFA")
+        Me.BarButtonItemTlacFA.Id = 32
+        Me.BarButtonItemTlacFA.Name = "BarButtonItemTlacFA"
+        '
+        'BarButtonItemRekapitulacia
+        '
+        resources.ApplyResources(Me.BarButtonItemRekapitulacia, "BarButtonItemRekapitulacia")
+        Me.BarButtonItemRekapitulacia.Id = 35
+        Me.BarButtonItemRekapitulacia.Name = "BarButtonItemRekapitulacia"
+        '
+        'RepositoryItemCheckedComboBoxEdit1
+        '
+        resources.ApplyResources(Me.RepositoryItemCheckedComboBoxEdit1, "RepositoryItemCheckedComboBoxEdit1")
+        Me.RepositoryItemCheckedComboBoxEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("RepositoryItemCheckedComboBoxEdit1.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.RepositoryItemCheckedComboBoxEdit1.Name = "RepositoryItemCheckedComboBoxEdit1"
+        '
+        'BarFilter
+        '
+        Me.BarFilter.BarName = "Custom 6"
+        Me.BarFilter.DockCol = 1
+        Me.BarFilter.DockRow = 1
+        Me.BarFilter.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.BarFilter.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarEditItemTypKarty), New DevExpress.XtraBars.LinkPersistInfo(Me.BarEditItemObd)})
+        Me.BarFilter.Offset = 197
+        resources.ApplyResources(Me.BarFilter, "BarFilter")
+        Me.BarFilter.Visible = False
+        '
+        'BarEditItemTypKarty
+        '
+        resources.ApplyResources(Me.BarEditItemTypKarty, "BarEditItemTypKarty")
+        Me.BarEditItemTypKarty.Edit = Me.RepositoryItemCheckedComboBoxEdit2
+        Me.BarEditItemTypKarty.Id = 37
+        Me.BarEditItemTypKarty.Name = "BarEditItemTypKarty"
+        '
+        'RepositoryItemCheckedComboBoxEdit2
+        '
+        resources.ApplyResources(Me.RepositoryItemCheckedComboBoxEdit2, "RepositoryItemCheckedComboBoxEdit2")
+        Me.RepositoryItemCheckedComboBoxEdit2.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("RepositoryItemCheckedComboBoxEdit2.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.RepositoryItemCheckedComboBoxEdit2.Name = "RepositoryItemCheckedComboBoxEdit2"
+        '
+        'BarEditItemObd
+        '
+        Me.BarEditItemObd.Edit = Me.RepositoryItemLookUpEditObd
+        Me.BarEditItemObd.Id = 38
+        Me.BarEditItemObd.Name = "BarEditItemObd"
+        '
+        'RepositoryItemLookUpEditObd
+        '
+        resources.ApplyResources(Me.RepositoryItemLookUpEditObd, "RepositoryItemLookUpEditObd")
+        Me.RepositoryItemLookUpEditObd.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("RepositoryItemLookUpEditObd.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.RepositoryItemLookUpEditObd.Name = "RepositoryItemLookUpEditObd"
+        '
+        'BarButtonItemZobrazitPrehlady
+        '
+        resources.ApplyResources(Me.BarButtonItemZobrazitPrehlady, "BarButtonItemZobrazitPrehlady")
+        Me.BarButtonItemZobrazitPrehlady.Id = 39
+        Me.BarButtonItemZobrazitPrehlady.Name = "BarButtonItemZobrazitPrehlady"
+        '
+        'BarButtonItemZobrazitPrehlad
+        '
+        resources.ApplyResources(Me.BarButtonItemZobrazitPrehlad, "BarButtonItemZobrazitPrehlad")
+        Me.BarButtonItemZobrazitPrehlad.Id = 40
+        Me.BarButtonItemZobrazitPrehlad.Name = "BarButtonItemZobrazitPrehlad"
+        '
+        'BarButtonItemZobrazitPriemCeny
+        '
+        resources.ApplyResources(Me.BarButtonItemZobrazitPriemCeny, "BarButtonItemZobrazitPriemCeny")
+        Me.BarButtonItemZobrazitPriemCeny.Id = 41
+        Me.BarButtonItemZobrazitPriemCeny.Name = "BarButtonItemZobrazitPriemCeny"
+        '
+        'BarButtonItemZobrazitPohybyAdv
+        '
+        resources.ApplyResources(Me.BarButtonItemZobrazitPohybyAdv, "BarButtonItemZobrazitPohybyAdv")
+        Me.BarButtonItemZobrazitPohybyAdv.Id = 42
+        Me.BarButtonItemZobrazitPohybyAdv.Name = "BarButtonItemZobrazitPohybyAdv"
+        '
+        'BarButtonItemZobrazitStavyPoSkladoch
+        '
+        resources.ApplyResources(Me.BarButtonItemZobrazitStavyPoSkladoch, "BarButtonItemZobrazitStavyPoSkladoch")
+        Me.BarButtonItemZobrazitStavyPoSkladoch.Id = 43
+        Me.BarButtonItemZobrazitStavyPoSkladoch.Name = "BarButtonItemZobrazitStavyPoSkladoch"
+        '
+        'uPanelGridRekapitulacia
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.Name = "uPanelGridRekapitulacia"
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemCheckedComboBoxEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemCheckedComboBoxEdit2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemLookUpEditObd, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents BarButtonItemTlacFA As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemRekapitulacia As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepositoryItemCheckedComboBoxEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit
+    Friend WithEvents BarFilter As DevExpress.XtraBars.Bar
+    Friend WithEvents BarEditItemTypKarty As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCheckedComboBoxEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit
+    Friend WithEvents BarEditItemObd As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemLookUpEditObd As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents BarButtonItemZobrazitPrehlady As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemZobrazitPrehlad As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemZobrazitPriemCeny As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemZobrazitPohybyAdv As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemZobrazitStavyPoSkladoch As DevExpress.XtraBars.BarButtonItem
+End Class
+End Namespace

@@ -1,0 +1,72 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class uPanelKatalogDoplUdaje
+    Inherits ObneDor.Fw.Win.bXtraUserControl
+
+    Friend WithEvents BLayoutControlKatalogDoplUdaje As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents BTextEditNazov3 As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditNazov2 As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BSimpleButton4 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BCheckEditVyziadanaCena As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVyziadaneMnozstvo As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents bLookUpEditDodavatel As ObneDor.Fw.Win.bLookUpEditXmn
+    Friend WithEvents BLookUpEditMnozstevnaZlava As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents BCheckEditNieZlavy As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditEvidVyrCisla As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BTextEditJKPOV As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLabelControlCiara2 As ObneDor.Fw.Win.bLabelControlCiara
+    Friend WithEvents BLabelControlCiara1 As ObneDor.Fw.Win.bLabelControlCiara
+    Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemNieZlavy As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents SimpleLabelItem2 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItem1 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents EmptySpaceItem8 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem10 As ObneDor.Fw.Win.bLayoutControlItem
+    Public WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditKatalogoveCislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItemKatCis As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditPriznak1 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItemPriznak1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditVyrobca As ObneDor.Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents BLayoutControlItemVyrobca As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditWebObchod As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItemWebObchod As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckedComboBoxEditWebObchody As ObneDor.Fw.Win.bCheckedComboBoxEdit
+    Friend WithEvents BLayoutControlItemWebObchody As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents SimpleLabelItemWebObchod As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BCheckEditJeJCD As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItemJeJCD As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem6 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents SimpleLabelItem3 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BLookUpEditMJPreStitky As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem7 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BTextEditPocetPreStitky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem14 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BCheckEditNieZlavyAkMnozstevna As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItemNieZlavyAkMnozstevna As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem12 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLookUpEditOddelenie As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents BLayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem5 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BCheckEditRezijnaKomponentar As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents layRezijna As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditImportXlsPeZmenitPC As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem9 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BSearchLookUpEditXnoSkupinovaKarta As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents BSearchLookUpEditXno1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BLCSkupinovaKarta As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditEvidSarze As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents laySarze As ObneDor.Fw.Win.bLayoutControlItem
+End Class
+End Namespace

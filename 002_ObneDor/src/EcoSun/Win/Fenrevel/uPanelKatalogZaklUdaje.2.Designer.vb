@@ -1,0 +1,70 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class uPanelKatalogZaklUdaje
+    Inherits ObneDor.Fw.Win.bXtraUserControl
+
+    Friend WithEvents BLayoutControlKatalogZaklUdaje As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLookUpEditColnySadzobnik As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BButtonEditEAN1 As ObneDor.Fw.Win.bButtonEditEAN
+    Friend WithEvents BButtonEditCislo As ObneDor.Fw.Win.bButtonEdit
+    Friend WithEvents BImageComboBoxEditTypKarty As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BLookUpEditMernaJednotka As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents BLookUpEditKartaSkupina As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BTextEditObjem As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTextEditHmotnost As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BLookUpKategoria3 As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpKategoria2 As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpKategoria1 As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpEditDph As LookUpEditDphSadzba
+    Friend WithEvents BTextEditNazov As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemEAN As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemCislo As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Public WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlGroupKatalog As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlGroupCharakter As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem10 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem9 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem7 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem8 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem10 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem9 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem11 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem12 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem6 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents XtraUserControlKarta As DevExpress.XtraEditors.XtraUserControl
+    Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BSearchLookUpEditLinqZariadenie As ObneDor.Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpKategoria5 As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpKategoria4 As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem14 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditText2 As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditText1 As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem16 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem17 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BSearchLookUpEditLinqVyrobca As ObneDor.Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents BSearchLookUpEditLinq1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BLayoutControlItemVyrobca As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditXmnDodavatel As ObneDor.Fw.Win.bLookUpEditXmn
+    Friend WithEvents BLayoutControlItemDodavatel As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditJKPOV As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlItemJKPOV As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditNakupnaCena As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BLayoutControlItemNakupnaCena As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditPlocha As ObneDor.Fw.Win.bCalcEdit
+End Class
+End Namespace

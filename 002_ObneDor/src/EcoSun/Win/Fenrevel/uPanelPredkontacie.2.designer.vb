@@ -1,0 +1,72 @@
+Namespace EcoSun.Win.Fenrevel
+Partial Class uPanelPredkontacie
+    Inherits Fw.Win.bXtraUserControl
+
+    Friend WithEvents BLayoutControl1 As Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents BTextEditCisloKarty As Fw.Win.bTextEdit
+    Friend WithEvents BTextEditSklad As Fw.Win.bTextEdit
+    Friend WithEvents BTextEditTypKarty As Fw.Win.bTextEdit
+    Friend WithEvents BTextEditTypPoh As Fw.Win.bTextEdit
+    Friend WithEvents BTextEditTypDokladu As Fw.Win.bTextEdit
+    Friend WithEvents BLookUpEditTypPredkontacie As Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem4 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem3 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem1 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem9 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLabelControl2 As Fw.Win.bLabelControl
+    Friend WithEvents BLabelControl4 As Fw.Win.bLabelControl
+    Friend WithEvents BLookUpEditUcetSklMD As Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpEditUcetSklDL As Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpEditHSSklMD As Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpEditHSSklDL As Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpEditUcetFaPolMD As Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpEditHSFaPolMD As Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpEditUcetFaPolDL As Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpEditHSFaPolDL As Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLabelControl3 As Fw.Win.bLabelControl
+    Friend WithEvents BLabelControl1 As Fw.Win.bLabelControl
+    Friend WithEvents BLabelControlFaMD As Fw.Win.bLabelControl
+    Friend WithEvents BLabelControlFaDL As Fw.Win.bLabelControl
+    Friend WithEvents emptyFASKL As Fw.Win.bEmptySpaceItem
+    Friend WithEvents grpSklad As Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem17 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem16 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemUcetSklMD As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemUcetSklDL As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemHSSklMD As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemHSSklDL As Fw.Win.bLayoutControlItem
+    Friend WithEvents SimpleSeparator2 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents SimpleSeparator3 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents SimpleSeparator4 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents grpFA As Fw.Win.bLayoutControlGroup
+    Friend WithEvents layFaPolMD As Fw.Win.bLayoutControlItem
+    Friend WithEvents layFaPolHSMD As Fw.Win.bLayoutControlItem
+    Friend WithEvents layFaPolDL As Fw.Win.bLayoutControlItem
+    Friend WithEvents layFaPolHSDL As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem7 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem8 As Fw.Win.bLayoutControlItem
+    Friend WithEvents SimpleSeparator1 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents SimpleSeparator5 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents SimpleSeparator6 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents LayoutControlItemDoklMD As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemDoklDL As Fw.Win.bLayoutControlItem
+    Friend WithEvents BSearchLookUpEditZakazka As Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem12 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem2 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents item0 As Fw.Win.bLayoutControlItem
+    Friend WithEvents item3 As Fw.Win.bLayoutControlItem
+    Friend WithEvents btnObnovitPk As Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem2 As Fw.Win.bLayoutControlItem
+    Friend WithEvents btnKarta As Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem5 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem4 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents btnPkDoklad As Fw.Win.bSimpleButton
+    Friend WithEvents layBtnPkDoklad As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem5 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BCheckEditAktualizovatDruhUctDoklPodlaTypu As Fw.Win.bCheckEdit
+End Class
+End Namespace

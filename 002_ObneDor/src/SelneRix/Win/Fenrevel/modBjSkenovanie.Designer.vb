@@ -1,0 +1,193 @@
+Namespace SelneRix.Win.Fenrevel
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class BjSkenovanieMsgBoxOznam
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.BLayoutControlMain = New ObneDor.Fw.Win.bLayoutControl()
+        Me.ucLKKOK = New ObneDor.SelneRix.Win.Fenrevel.ucBarControlLowLevelKeyboard()
+        Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
+        Me.BLayoutControlItemLLKKoniec = New ObneDor.Fw.Win.bLayoutControlItem()
+        Me.EmptySpaceItem1 = New DevExpress.XtraLayout.EmptySpaceItem()
+        Me.EmptySpaceItem2 = New DevExpress.XtraLayout.EmptySpaceItem()
+        Me.SimpleLabelItemText = New DevExpress.XtraLayout.SimpleLabelItem()
+        CType(Me.BLayoutControlMain, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BLayoutControlMain.SuspendLayout()
+        CType(Me.Root, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BLayoutControlItemLLKKoniec, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.EmptySpaceItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.EmptySpaceItem2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SimpleLabelItemText, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BLayoutControlMain
+        '
+        Me.BLayoutControlMain.Controls.Add(Me.ucLKKOK)
+        Me.BLayoutControlMain.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.BLayoutControlMain.LayoutVersion = "1"
+        Me.BLayoutControlMain.Location = New System.Drawing.Point(0, 0)
+        Me.BLayoutControlMain.Name = "BLayoutControlMain"
+        Me.BLayoutControlMain.OptionsCustomizationForm.DesignTimeCustomizationFormPositionAndSize = New System.Drawing.Rectangle(1270, 328, 650, 400)
+        Me.BLayoutControlMain.Root = Me.Root
+        Me.BLayoutControlMain.Size = New System.Drawing.Size(672, 168)
+        Me.BLayoutControlMain.TabIndex = 0
+        Me.BLayoutControlMain.Text = "BLayoutControl1"
+        '
+        'ucLKKOK
+        '
+        Me.ucLKKOK.BlikFarba = System.Drawing.Color.Empty
+        Me.ucLKKOK.Location = New System.Drawing.Point(560, 45)
+        Me.ucLKKOK.Name = "ucLKKOK"
+        Me.ucLKKOK.Objekt = Nothing
+        Me.ucLKKOK.QrCode = Nothing
+        Me.ucLKKOK.Size = New System.Drawing.Size(100, 111)
+        Me.ucLKKOK.TabIndex = 5
+        '
+        'Root
+        '
+        Me.Root.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+        Me.Root.GroupBordersVisible = False
+        Me.Root.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.BLayoutControlItemLLKKoniec, Me.EmptySpaceItem1, Me.EmptySpaceItem2, Me.SimpleLabelItemText})
+        Me.Root.Name = "Root"
+        Me.Root.Size = New System.Drawing.Size(672, 168)
+        Me.Root.TextVisible = False
+        '
+        'BLayoutControlItemLLKKoniec
+        '
+        Me.BLayoutControlItemLLKKoniec.Control = Me.ucLKKOK
+        Me.BLayoutControlItemLLKKoniec.Location = New System.Drawing.Point(548, 33)
+        Me.BLayoutControlItemLLKKoniec.Name = "BLayoutControlItemLLKKoniec"
+        Me.BLayoutControlItemLLKKoniec.Size = New System.Drawing.Size(104, 115)
+        Me.BLayoutControlItemLLKKoniec.Text = "Koniec"
+        Me.BLayoutControlItemLLKKoniec.TextSize = New System.Drawing.Size(0, 0)
+        Me.BLayoutControlItemLLKKoniec.TextVisible = False
+        '
+        'EmptySpaceItem1
+        '
+        Me.EmptySpaceItem1.AllowHotTrack = False
+        Me.EmptySpaceItem1.Location = New System.Drawing.Point(0, 23)
+        Me.EmptySpaceItem1.MaxSize = New System.Drawing.Size(0, 10)
+        Me.EmptySpaceItem1.MinSize = New System.Drawing.Size(10, 10)
+        Me.EmptySpaceItem1.Name = "EmptySpaceItem1"
+        Me.EmptySpaceItem1.Size = New System.Drawing.Size(652, 10)
+        Me.EmptySpaceItem1.SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
+        Me.EmptySpaceItem1.TextSize = New System.Drawing.Size(0, 0)
+        '
+        'EmptySpaceItem2
+        '
+        Me.EmptySpaceItem2.AllowHotTrack = False
+        Me.EmptySpaceItem2.Location = New System.Drawing.Point(0, 33)
+        Me.EmptySpaceItem2.Name = "EmptySpaceItem2"
+        Me.EmptySpaceItem2.Size = New System.Drawing.Size(548, 115)
+        Me.EmptySpaceItem2.TextSize = New System.Drawing.Size(0, 0)
+        '
+        'SimpleLabelItemText
+        '
+        Me.SimpleLabelItemText.AllowHotTrack = False
+        Me.SimpleLabelItemText.AppearanceItemCaption.FontSizeDelta = 4
+        Me.SimpleLabelItemText.AppearanceItemCaption.Options.UseFont = True
+        Me.SimpleLabelItemText.AppearanceItemCaption.Options.UseTextOptions = True
+        Me.SimpleLabelItemText.AppearanceItemCaption.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.SimpleLabelItemText.Location = New System.Drawing.Point(0, 0)
+        Me.SimpleLabelItemText.Name = "SimpleLabelItemText"
+        Me.SimpleLabelItemText.Size = New System.Drawing.Size(652, 23)
+        Me.SimpleLabelItemText.Text = "...text..."
+        Me.SimpleLabelItemText.TextSize = New System.Drawing.Size(56, 19)
+        '
+        'BjSkenovanieMsgBoxOznam
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(672, 168)
+        Me.Controls.Add(Me.BLayoutControlMain)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "BjSkenovanieMsgBoxOznam"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Skenovanie"
+        CType(Me.BLayoutControlMain, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.BLayoutControlMain.ResumeLayout(False)
+        CType(Me.Root, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BLayoutControlItemLLKKoniec, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.EmptySpaceItem1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.EmptySpaceItem2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SimpleLabelItemText, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents BLayoutControlMain As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents Root As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents ucLKKOK As ObneDor.SelneRix.Win.Fenrevel.ucBarControlLowLevelKeyboard
+    Friend WithEvents BLayoutControlItemLLKKoniec As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents SimpleLabelItemText As DevExpress.XtraLayout.SimpleLabelItem
+End Class
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class BjSkenovanieChyby
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ucLKKZrusit = New ObneDor.SelneRix.Win.Fenrevel.ucBarControlLowLevelKeyboard()
+        Me.SuspendLayout()
+        '
+        'ucLKKZrusit
+        '
+        Me.ucLKKZrusit.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ucLKKZrusit.BlikFarba = System.Drawing.Color.Empty
+        Me.ucLKKZrusit.Location = New System.Drawing.Point(974, 537)
+        Me.ucLKKZrusit.Name = "ucLKKZrusit"
+        Me.ucLKKZrusit.Objekt = Nothing
+        Me.ucLKKZrusit.QrCode = Nothing
+        Me.ucLKKZrusit.Size = New System.Drawing.Size(120, 135)
+        Me.ucLKKZrusit.TabIndex = 0
+        '
+        'BjSkenovanieChyby
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1106, 684)
+        Me.Controls.Add(Me.ucLKKZrusit)
+        Me.Name = "BjSkenovanieChyby"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.Text = "Výber chyby"
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents ucLKKZrusit As ucBarControlLowLevelKeyboard
+End Class
+End Namespace

@@ -1,0 +1,73 @@
+Namespace EcoSun.Win.Pam
+Partial Class EditInfoKartaObcan3Krajin
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents Root As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BTextEditZamestnanec As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents lciZamestnanec As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents panelAdresaTrvalyPobytZahranicie As ObneDor.EcoSun.Win.Pam.uPanelAdresaPamZahr
+    Friend WithEvents panelAdresaPobytuSR As ObneDor.EcoSun.Win.Pam.uPanelAdresaPam
+    Friend WithEvents BTextEditCisloCestovnehoPasu As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents lciCisloCestovnehoPasu As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents lcgAdresaPobytuSR As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents lcgTrvalyPobytZahranicie As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BRadioGroupNajvyssieVzdelanie As ObneDor.Fw.Win.bRadioGroup
+    Friend WithEvents lcgNajvyssieVzdelanie As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditProfesiaText As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BMemoEditSKISCO08 As ObneDor.Fw.Win.bMemoEdit
+    Friend WithEvents BDateEditDobaUrcita As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditZaciatok As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents lcgInfoOzamestnaniNaSR As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents lciDenNastupu As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents lciPredpokladanyKoniec As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents lciSkISCO08 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents lciProfesiaText As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BRadioGroupFormaPP As ObneDor.Fw.Win.bRadioGroup
+    Friend WithEvents lcgInfoOZamestnavatelovi As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents lciPracovnyVztah As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditOranizaciaVlastna As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditICO As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents lciIco As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents lci As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditSidloVlastna As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents lciSidloVlastna As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents panelAdresaPamAdresaMiestaVykonu As ObneDor.EcoSun.Win.Pam.uPanelAdresaPam
+    Friend WithEvents lcgAdresaMiestaVykonu As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BSearchLookUpEditXnoVykonZamtel As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditXnoVykonSkNace As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents BSearchLookUpEditXno1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BTextEditVykonIcoZamtel As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents lcgFirmaPriVyslani As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents lciVykonIcoZamtel As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents lciVykonSkNace As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents lciVykonZamtel As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents PanelAdresaPamVykonAdresaMiesta As ObneDor.EcoSun.Win.Pam.uPanelAdresaPam
+    Friend WithEvents lciAdresaMiestaVykonu As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditVykonSidlo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents lciVykonOrgSidlo As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BSearchLookUpEditXnoKontaktnaOsoba As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BTextEditInfoVykonVyslanie As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents lciDalsieInfoMiestaVykonu As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents lciKontaktnaOsoba As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditDoplInfoMiestVykonu As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents lciDoplInfoMiestVykonu As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditDovodSkoncenia As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditCisloKarty As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BSearchLookUpEditXnoVydanyVstate As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BLayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem4 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
+End Class
+End Namespace

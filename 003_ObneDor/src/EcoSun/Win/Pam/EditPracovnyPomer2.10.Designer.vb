@@ -1,0 +1,72 @@
+Namespace EcoSun.Win.Pam
+Partial Class EditPracovnyPomer2
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BCalcEditPercentoZPztel As Fw.Win.bCalcEdit
+    Friend WithEvents BLayoutControlItem8 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem25 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BImageComboBoxEditDoplnkovyKod As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BLayoutControlItem9 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BSearchLookUpEditXnoZamestnanec As Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents BSearchLookUpEditXno1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BLCItemZamestnanec As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem10 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem30 As DevExpress.XtraLayout.EmptySpaceItem
+    Private WithEvents BCheckEditObecPolicajt As Fw.Win.bCheckEdit
+    Friend WithEvents BTextEditICPV As Fw.Win.bTextEdit
+    Friend WithEvents lciICPV As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditFinancnyPrispNaStravu As Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItem11 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditPozastavenyPredcasDoch As Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItem12 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditGastraKartaCislo As Fw.Win.bTextEdit
+    Friend WithEvents EmptySpaceItem33 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLayoutControlItem13 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BImageComboBoxEditSposobStravovania As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents lciSposobStravovania As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditPoistenieFinPodpory As Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItem14 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem16 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem24 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem34 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BCheckEditPracujePocasRD As Fw.Win.bCheckEdit
+    Friend WithEvents lciPPpokracujePocasRD As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem26 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BehaviorManager1 As DevExpress.Utils.Behaviors.BehaviorManager
+    Friend WithEvents BLayoutControlItem16 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditMiestoVykonuPrace As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents BLayoutControlGroup1 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents BCheckEditInfoPracovnyCas As Fw.Win.bCheckEdit
+    Friend WithEvents BMemoEditInfoTextPracovnyCas As Fw.Win.bMemoEdit
+    Friend WithEvents BCheckEditInfoMiestoVykonuPrace As Fw.Win.bCheckEdit
+    Friend WithEvents BMemoEditInfoTextMiestoVykonuPrace As Fw.Win.bMemoEdit
+    Friend WithEvents BLayoutControlItem18 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem19 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem36 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BCheckEditInfoOstatne As Fw.Win.bCheckEdit
+    Friend WithEvents BMemoEditInfoTextOstatne As Fw.Win.bMemoEdit
+    Friend WithEvents BCheckEditInfoSkonceniePP As Fw.Win.bCheckEdit
+    Friend WithEvents BMemoEditInfoTextSkonceniePP As Fw.Win.bMemoEdit
+    Friend WithEvents BCheckEditInfoSplatnostMzdy As Fw.Win.bCheckEdit
+    Friend WithEvents BMemoEditInfoTextSplatnostMzdy As Fw.Win.bMemoEdit
+    Friend WithEvents BCheckEditInfoVymeraDovolenky As Fw.Win.bCheckEdit
+    Friend WithEvents BMemoEditInfoTextVymeraDovolenky As Fw.Win.bMemoEdit
+    Friend WithEvents BTabbedGroup1 As Fw.Win.bTabbedGroup
+    Friend WithEvents BLayoutControlGroup2 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem35 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLayoutControlItem17 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem15 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlGroup3 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlItem21 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem20 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem22 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem23 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem32 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem37 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLayoutControlGroup5 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlItem24 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem25 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem26 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem27 As Fw.Win.bLayoutControlItem
+End Class
+End Namespace

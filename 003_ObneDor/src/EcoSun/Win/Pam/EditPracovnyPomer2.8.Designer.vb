@@ -1,0 +1,76 @@
+Namespace EcoSun.Win.Pam
+Partial Class EditPracovnyPomer2
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BCalcEditVyplatneMiesto As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditZapocitaneMesiace As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditZapocitaneRoky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPredchdni As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPredchRoky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTextEditPracOblek As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPracObuv As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLookUpEditXpcDovodUkoncenia As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents UPanelEditLabel1 As ObneDor.Fw.Win.uPanelEditLabel
+    Friend WithEvents BCheckEditUplatnitOPpreZP As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLookUpEditXnoBankovyUcet As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlGroup14 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem51 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem52 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents TabbedControlGroup2 As Global.DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem34 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroup5 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlGroup13 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem55 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem56 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem60 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroup4 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents item1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem42 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents item4 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem57 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem58 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BImageComboBoxEditOdmenovanieDohody As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BDateEditSkusobnaDobaDo As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDobaUrcitaDo As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents LCDobaUrcitaDo As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCSkusobnaDobaDo As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditNeodhlasovatZP As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditNepocitajSF As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem62 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditNeplatitNevycDov As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents lcNeplatitNevycDov As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem7 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem14 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem28 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem53 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents item3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem54 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem31 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem46 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem27 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem29 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BLabel4 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel3 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel2 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel1 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem24 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem25 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem30 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem26 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem27 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem28 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem22 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem29 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem23 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem21 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem22 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem39 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem40 As ObneDor.Fw.Win.bLayoutControlItem
+End Class
+End Namespace

@@ -1,0 +1,76 @@
+Namespace EcoSun.Win.Pam
+Partial Class EditPracovnyPomer2
+    Inherits Fw.Win._frmEditDetail
+
+    Friend WithEvents LayoutControlItem41 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem8 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem9 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem64 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem12 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem65 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem1 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem45 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem43 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem17 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem18 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem21 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem19 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem47 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem59 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem16 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem15 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem49 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem44 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem32 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem4 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem11 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem5 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem36 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem13 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem8 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LCSposobOdmenDohody As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemStupenNarocnosti As Fw.Win.bLayoutControlItem
+    Friend WithEvents LCNeodhlasovatZP As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem10 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem50 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem37 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem14 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem17 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem18 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem10 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem66 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem67 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem3 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem6 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem15 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents BTextEditBankovyUcetVS As Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlItem1 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditM1_090 As Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlItem2 As Fw.Win.bLayoutControlItem
+    Friend WithEvents TabControlPracovnyPomer As Fw.Win.bXtraTabControl
+    Friend WithEvents tabMzdovePolozky As Fw.Win.bXtraTabPage
+    Friend WithEvents tabNepritomnost As Fw.Win.bXtraTabPage
+    Friend WithEvents tabOdchylky As Fw.Win.bXtraTabPage
+    Friend WithEvents tabDDS As Fw.Win.bXtraTabPage
+    Friend WithEvents tabELDP As Fw.Win.bXtraTabPage
+    Friend WithEvents tabRLFO As Fw.Win.bXtraTabPage
+    Friend WithEvents tabPrilohy As Fw.Win.bXtraTabPage
+    Friend WithEvents BLayoutControlItem3 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditZahranicnaLegislativa As Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItem4 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditCipInterneID As Fw.Win.bTextEdit
+    Friend WithEvents BCalcEditCipID As Fw.Win.bCalcEdit
+    Friend WithEvents BLCCipID As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLCCipInterneID As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem5 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem23 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BCalcEditSkupinaStravnika As Fw.Win.bCalcEdit
+    Friend WithEvents BLCSkupinaStravnika As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditSadzbaZaPriechod As Fw.Win.bCalcEdit
+    Friend WithEvents BTextEditCipInterneID2 As Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlItem5 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem6 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditPrispevokZPtel As Fw.Win.bCalcEdit
+    Friend WithEvents BLayoutControlItem7 As Fw.Win.bLayoutControlItem
+End Class
+End Namespace

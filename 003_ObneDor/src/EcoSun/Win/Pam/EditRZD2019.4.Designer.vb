@@ -1,0 +1,7 @@
+Namespace EcoSun.Win.Pam
+Partial Class EditRZD2019
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+
+End Class
+End Namespace

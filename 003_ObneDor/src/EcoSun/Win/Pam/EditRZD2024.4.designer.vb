@@ -1,0 +1,585 @@
+Namespace EcoSun.Win.Pam
+Partial Class EditRZD2024
+        Inherits ObneDor.Fw.Win._frmEditDetail
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponentPart3()
+        CType(Me.BSimpleButtonPrepocitaj, DevExpress.XtraEditors.SimpleButton).Text = "&Prepočet ročného zúčtovania dane"
+        Me.BCalcEditZnizenieSpolu.EnterIndex = 0
+        Me.BCalcEditZnizenieSpolu.EnterStop = False
+        Me.BCalcEditZnizenieSpolu.HodnotaAutomatickyPamatat = False
+        Me.BCalcEditZnizenieSpolu.Location = New System.Drawing.Point(256, 313)
+        CType(Me.BCalcEditZnizenieSpolu, DevExpress.XtraEditors.BaseEdit).MenuManager = Me.BarManagerEdit
+        Me.BCalcEditZnizenieSpolu.Name = "BCalcEditZnizenieSpolu"
+        Me.BCalcEditZnizenieSpolu.NemenitDisabledColor = False
+        Me.BCalcEditZnizenieSpolu.NezobrazovatKalkulacku = True
+        Me.BCalcEditZnizenieSpolu.NezobrazovatNulu = False
+        CType(Me.BCalcEditZnizenieSpolu.Properties, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit).Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BCalcEditZnizenieSpolu.Properties.DisplayFormat.FormatString = "n2"
+        Me.BCalcEditZnizenieSpolu.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditZnizenieSpolu.Properties.EditFormat.FormatString = "n2"
+        Me.BCalcEditZnizenieSpolu.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditZnizenieSpolu.Properties.MaskSettings.Set("mask", "n2")
+        Me.BCalcEditZnizenieSpolu.Size = New System.Drawing.Size(188, 20)
+        Me.BCalcEditZnizenieSpolu.StyleController = Me.BLayoutControl1
+        Me.BCalcEditZnizenieSpolu.TabIndex = 21
+        Me.BCalcEditZnizenieSpolu.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditDan
+        '
+        Me.BCalcEditDan.EnterIndex = 0
+        Me.BCalcEditDan.EnterStop = False
+        Me.BCalcEditDan.HodnotaAutomatickyPamatat = False
+        Me.BCalcEditDan.Location = New System.Drawing.Point(255, 361)
+        CType(Me.BCalcEditDan, DevExpress.XtraEditors.BaseEdit).MenuManager = Me.BarManagerEdit
+        Me.BCalcEditDan.Name = "BCalcEditDan"
+        Me.BCalcEditDan.NemenitDisabledColor = False
+        Me.BCalcEditDan.NezobrazovatKalkulacku = True
+        Me.BCalcEditDan.NezobrazovatNulu = False
+        CType(Me.BCalcEditDan.Properties, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit).Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BCalcEditDan.Properties.DisplayFormat.FormatString = "n2"
+        Me.BCalcEditDan.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditDan.Properties.EditFormat.FormatString = "n2"
+        Me.BCalcEditDan.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditDan.Properties.MaskSettings.Set("mask", "n2")
+        Me.BCalcEditDan.Size = New System.Drawing.Size(189, 20)
+        Me.BCalcEditDan.StyleController = Me.BLayoutControl1
+        Me.BCalcEditDan.TabIndex = 23
+        Me.BCalcEditDan.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditZdanitelneMzda
+        '
+        Me.BCalcEditZdanitelneMzda.EnterIndex = 0
+        Me.BCalcEditZdanitelneMzda.EnterStop = False
+        Me.BCalcEditZdanitelneMzda.HodnotaAutomatickyPamatat = False
+        Me.BCalcEditZdanitelneMzda.Location = New System.Drawing.Point(255, 337)
+        CType(Me.BCalcEditZdanitelneMzda, DevExpress.XtraEditors.BaseEdit).MenuManager = Me.BarManagerEdit
+        Me.BCalcEditZdanitelneMzda.Name = "BCalcEditZdanitelneMzda"
+        Me.BCalcEditZdanitelneMzda.NemenitDisabledColor = False
+        Me.BCalcEditZdanitelneMzda.NezobrazovatKalkulacku = True
+        Me.BCalcEditZdanitelneMzda.NezobrazovatNulu = False
+        CType(Me.BCalcEditZdanitelneMzda.Properties, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit).Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BCalcEditZdanitelneMzda.Properties.DisplayFormat.FormatString = "n2"
+        Me.BCalcEditZdanitelneMzda.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditZdanitelneMzda.Properties.EditFormat.FormatString = "n2"
+        Me.BCalcEditZdanitelneMzda.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditZdanitelneMzda.Properties.MaskSettings.Set("mask", "n2")
+        Me.BCalcEditZdanitelneMzda.Size = New System.Drawing.Size(189, 20)
+        Me.BCalcEditZdanitelneMzda.StyleController = Me.BLayoutControl1
+        Me.BCalcEditZdanitelneMzda.TabIndex = 22
+        Me.BCalcEditZdanitelneMzda.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditPrispevkyDDS
+        '
+        Me.BCalcEditPrispevkyDDS.EnterIndex = 0
+        Me.BCalcEditPrispevkyDDS.EnterStop = False
+        Me.BCalcEditPrispevkyDDS.HodnotaAutomatickyPamatat = False
+        Me.BCalcEditPrispevkyDDS.Location = New System.Drawing.Point(256, 289)
+        CType(Me.BCalcEditPrispevkyDDS, DevExpress.XtraEditors.BaseEdit).MenuManager = Me.BarManagerEdit
+        Me.BCalcEditPrispevkyDDS.Name = "BCalcEditPrispevkyDDS"
+        Me.BCalcEditPrispevkyDDS.NemenitDisabledColor = False
+        Me.BCalcEditPrispevkyDDS.NezobrazovatKalkulacku = True
+        Me.BCalcEditPrispevkyDDS.NezobrazovatNulu = False
+        CType(Me.BCalcEditPrispevkyDDS.Properties, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit).Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BCalcEditPrispevkyDDS.Properties.DisplayFormat.FormatString = "n2"
+        Me.BCalcEditPrispevkyDDS.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditPrispevkyDDS.Properties.EditFormat.FormatString = "n2"
+        Me.BCalcEditPrispevkyDDS.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditPrispevkyDDS.Properties.MaskSettings.Set("mask", "n2")
+        Me.BCalcEditPrispevkyDDS.Size = New System.Drawing.Size(188, 20)
+        Me.BCalcEditPrispevkyDDS.StyleController = Me.BLayoutControl1
+        Me.BCalcEditPrispevkyDDS.TabIndex = 18
+        Me.BCalcEditPrispevkyDDS.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditNaManzelku
+        '
+        Me.BCalcEditNaManzelku.EnterIndex = 0
+        Me.BCalcEditNaManzelku.EnterStop = False
+        Me.BCalcEditNaManzelku.HodnotaAutomatickyPamatat = False
+        Me.BCalcEditNaManzelku.Location = New System.Drawing.Point(256, 265)
+        CType(Me.BCalcEditNaManzelku, DevExpress.XtraEditors.BaseEdit).MenuManager = Me.BarManagerEdit
+        Me.BCalcEditNaManzelku.Name = "BCalcEditNaManzelku"
+        Me.BCalcEditNaManzelku.NemenitDisabledColor = False
+        Me.BCalcEditNaManzelku.NezobrazovatKalkulacku = True
+        Me.BCalcEditNaManzelku.NezobrazovatNulu = False
+        CType(Me.BCalcEditNaManzelku.Properties, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit).Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BCalcEditNaManzelku.Properties.DisplayFormat.FormatString = "n2"
+        Me.BCalcEditNaManzelku.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditNaManzelku.Properties.EditFormat.FormatString = "n2"
+        Me.BCalcEditNaManzelku.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditNaManzelku.Properties.MaskSettings.Set("mask", "n2")
+        Me.BCalcEditNaManzelku.Size = New System.Drawing.Size(188, 20)
+        Me.BCalcEditNaManzelku.StyleController = Me.BLayoutControl1
+        Me.BCalcEditNaManzelku.TabIndex = 17
+        Me.BCalcEditNaManzelku.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditNaDanovnika
+        '
+        Me.BCalcEditNaDanovnika.EnterIndex = 0
+        Me.BCalcEditNaDanovnika.EnterStop = False
+        Me.BCalcEditNaDanovnika.HodnotaAutomatickyPamatat = False
+        Me.BCalcEditNaDanovnika.Location = New System.Drawing.Point(256, 216)
+        CType(Me.BCalcEditNaDanovnika, DevExpress.XtraEditors.BaseEdit).MenuManager = Me.BarManagerEdit
+        Me.BCalcEditNaDanovnika.Name = "BCalcEditNaDanovnika"
+        Me.BCalcEditNaDanovnika.NemenitDisabledColor = False
+        Me.BCalcEditNaDanovnika.NezobrazovatKalkulacku = True
+        Me.BCalcEditNaDanovnika.NezobrazovatNulu = False
+        CType(Me.BCalcEditNaDanovnika.Properties, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit).Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BCalcEditNaDanovnika.Properties.DisplayFormat.FormatString = "n2"
+        Me.BCalcEditNaDanovnika.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditNaDanovnika.Properties.EditFormat.FormatString = "n2"
+        Me.BCalcEditNaDanovnika.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditNaDanovnika.Properties.MaskSettings.Set("mask", "n2")
+        Me.BCalcEditNaDanovnika.Size = New System.Drawing.Size(90, 20)
+        Me.BCalcEditNaDanovnika.StyleController = Me.BLayoutControl1
+        Me.BCalcEditNaDanovnika.TabIndex = 13
+        Me.BCalcEditNaDanovnika.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditZakladDane
+        '
+        Me.BCalcEditZakladDane.EnterIndex = 0
+        Me.BCalcEditZakladDane.EnterStop = False
+        Me.BCalcEditZakladDane.HodnotaAutomatickyPamatat = False
+        Me.BCalcEditZakladDane.Location = New System.Drawing.Point(255, 192)
+        CType(Me.BCalcEditZakladDane, DevExpress.XtraEditors.BaseEdit).MenuManager = Me.BarManagerEdit
+        Me.BCalcEditZakladDane.Name = "BCalcEditZakladDane"
+        Me.BCalcEditZakladDane.NemenitDisabledColor = False
+        Me.BCalcEditZakladDane.NezobrazovatKalkulacku = True
+        Me.BCalcEditZakladDane.NezobrazovatNulu = False
+        CType(Me.BCalcEditZakladDane.Properties, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit).Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BCalcEditZakladDane.Properties.DisplayFormat.FormatString = "n2"
+        Me.BCalcEditZakladDane.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditZakladDane.Properties.EditFormat.FormatString = "n2"
+        Me.BCalcEditZakladDane.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditZakladDane.Properties.MaskSettings.Set("mask", "n2")
+        Me.BCalcEditZakladDane.Size = New System.Drawing.Size(189, 20)
+        Me.BCalcEditZakladDane.StyleController = Me.BLayoutControl1
+        Me.BCalcEditZakladDane.TabIndex = 12
+        Me.BCalcEditZakladDane.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditZdravotne
+        '
+        Me.BCalcEditZdravotne.EnterIndex = 0
+        Me.BCalcEditZdravotne.EnterStop = False
+        Me.BCalcEditZdravotne.HodnotaAutomatickyPamatat = False
+        Me.BCalcEditZdravotne.Location = New System.Drawing.Point(256, 168)
+        CType(Me.BCalcEditZdravotne, DevExpress.XtraEditors.BaseEdit).MenuManager = Me.BarManagerEdit
+        Me.BCalcEditZdravotne.Name = "BCalcEditZdravotne"
+        Me.BCalcEditZdravotne.NemenitDisabledColor = False
+        Me.BCalcEditZdravotne.NezobrazovatKalkulacku = True
+        Me.BCalcEditZdravotne.NezobrazovatNulu = False
+        CType(Me.BCalcEditZdravotne.Properties, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit).Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BCalcEditZdravotne.Properties.DisplayFormat.FormatString = "n2"
+        Me.BCalcEditZdravotne.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditZdravotne.Properties.EditFormat.FormatString = "n2"
+        Me.BCalcEditZdravotne.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditZdravotne.Properties.MaskSettings.Set("mask", "n2")
+        Me.BCalcEditZdravotne.Size = New System.Drawing.Size(188, 20)
+        Me.BCalcEditZdravotne.StyleController = Me.BLayoutControl1
+        Me.BCalcEditZdravotne.TabIndex = 11
+        Me.BCalcEditZdravotne.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditSocialne
+        '
+        Me.BCalcEditSocialne.EnterIndex = 0
+        Me.BCalcEditSocialne.EnterStop = False
+        Me.BCalcEditSocialne.HodnotaAutomatickyPamatat = False
+        Me.BCalcEditSocialne.Location = New System.Drawing.Point(256, 144)
+        CType(Me.BCalcEditSocialne, DevExpress.XtraEditors.BaseEdit).MenuManager = Me.BarManagerEdit
+        Me.BCalcEditSocialne.Name = "BCalcEditSocialne"
+        Me.BCalcEditSocialne.NemenitDisabledColor = False
+        Me.BCalcEditSocialne.NezobrazovatKalkulacku = True
+        Me.BCalcEditSocialne.NezobrazovatNulu = False
+        CType(Me.BCalcEditSocialne.Properties, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit).Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BCalcEditSocialne.Properties.DisplayFormat.FormatString = "n2"
+        Me.BCalcEditSocialne.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditSocialne.Properties.EditFormat.FormatString = "n2"
+        Me.BCalcEditSocialne.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditSocialne.Properties.MaskSettings.Set("mask", "n2")
+        Me.BCalcEditSocialne.Size = New System.Drawing.Size(188, 20)
+        Me.BCalcEditSocialne.StyleController = Me.BLayoutControl1
+        Me.BCalcEditSocialne.TabIndex = 10
+        Me.BCalcEditSocialne.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditPoistne
+        '
+        Me.BCalcEditPoistne.EnterIndex = 0
+        Me.BCalcEditPoistne.EnterStop = False
+        Me.BCalcEditPoistne.HodnotaAutomatickyPamatat = False
+        Me.BCalcEditPoistne.Location = New System.Drawing.Point(255, 120)
+        CType(Me.BCalcEditPoistne, DevExpress.XtraEditors.BaseEdit).MenuManager = Me.BarManagerEdit
+        Me.BCalcEditPoistne.Name = "BCalcEditPoistne"
+        Me.BCalcEditPoistne.NemenitDisabledColor = False
+        Me.BCalcEditPoistne.NezobrazovatKalkulacku = True
+        Me.BCalcEditPoistne.NezobrazovatNulu = False
+        CType(Me.BCalcEditPoistne.Properties, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit).Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BCalcEditPoistne.Properties.DisplayFormat.FormatString = "n2"
+        Me.BCalcEditPoistne.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditPoistne.Properties.EditFormat.FormatString = "n2"
+        Me.BCalcEditPoistne.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditPoistne.Properties.MaskSettings.Set("mask", "n2")
+        Me.BCalcEditPoistne.Size = New System.Drawing.Size(189, 20)
+        Me.BCalcEditPoistne.StyleController = Me.BLayoutControl1
+        Me.BCalcEditPoistne.TabIndex = 9
+        Me.BCalcEditPoistne.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditUhrnDohody
+        '
+        Me.BCalcEditUhrnDohody.EnterIndex = 0
+        Me.BCalcEditUhrnDohody.EnterStop = False
+        Me.BCalcEditUhrnDohody.HodnotaAutomatickyPamatat = False
+        Me.BCalcEditUhrnDohody.Location = New System.Drawing.Point(256, 96)
+        CType(Me.BCalcEditUhrnDohody, DevExpress.XtraEditors.BaseEdit).MenuManager = Me.BarManagerEdit
+        Me.BCalcEditUhrnDohody.Name = "BCalcEditUhrnDohody"
+        Me.BCalcEditUhrnDohody.NemenitDisabledColor = False
+        Me.BCalcEditUhrnDohody.NezobrazovatKalkulacku = True
+        Me.BCalcEditUhrnDohody.NezobrazovatNulu = False
+        CType(Me.BCalcEditUhrnDohody.Properties, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit).Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BCalcEditUhrnDohody.Properties.DisplayFormat.FormatString = "n2"
+        Me.BCalcEditUhrnDohody.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditUhrnDohody.Properties.EditFormat.FormatString = "n2"
+        Me.BCalcEditUhrnDohody.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditUhrnDohody.Properties.MaskSettings.Set("mask", "n2")
+        Me.BCalcEditUhrnDohody.Size = New System.Drawing.Size(188, 20)
+        Me.BCalcEditUhrnDohody.StyleController = Me.BLayoutControl1
+        Me.BCalcEditUhrnDohody.TabIndex = 8
+        Me.BCalcEditUhrnDohody.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditUhrnPrijmov
+        '
+        Me.BCalcEditUhrnPrijmov.EnterIndex = 0
+        Me.BCalcEditUhrnPrijmov.EnterStop = False
+        Me.BCalcEditUhrnPrijmov.HodnotaAutomatickyPamatat = False
+        Me.BCalcEditUhrnPrijmov.Location = New System.Drawing.Point(255, 72)
+        CType(Me.BCalcEditUhrnPrijmov, DevExpress.XtraEditors.BaseEdit).MenuManager = Me.BarManagerEdit
+        Me.BCalcEditUhrnPrijmov.Name = "BCalcEditUhrnPrijmov"
+        Me.BCalcEditUhrnPrijmov.NemenitDisabledColor = False
+        Me.BCalcEditUhrnPrijmov.NezobrazovatKalkulacku = True
+        Me.BCalcEditUhrnPrijmov.NezobrazovatNulu = False
+        CType(Me.BCalcEditUhrnPrijmov.Properties, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit).Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BCalcEditUhrnPrijmov.Properties.DisplayFormat.FormatString = "n2"
+        Me.BCalcEditUhrnPrijmov.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditUhrnPrijmov.Properties.EditFormat.FormatString = "n2"
+        Me.BCalcEditUhrnPrijmov.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.BCalcEditUhrnPrijmov.Properties.MaskSettings.Set("mask", "n2")
+        Me.BCalcEditUhrnPrijmov.Size = New System.Drawing.Size(189, 20)
+        Me.BCalcEditUhrnPrijmov.StyleController = Me.BLayoutControl1
+        Me.BCalcEditUhrnPrijmov.TabIndex = 7
+        Me.BCalcEditUhrnPrijmov.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BLookUpEditXpcZamestnanec
+        '
+        Me.BLookUpEditXpcZamestnanec.DajLenPrezeranie = False
+        Me.BLookUpEditXpcZamestnanec.EditValueObject = Nothing
+        Me.BLookUpEditXpcZamestnanec.EnterIndex = 0
+        Me.BLookUpEditXpcZamestnanec.EnterStop = False
+        Me.BLookUpEditXpcZamestnanec.HodnotaAutomatickyPamatat = False
+        Me.BLookUpEditXpcZamestnanec.Location = New System.Drawing.Point(131, 70)
+        CType(Me.BLookUpEditXpcZamestnanec, DevExpress.XtraEditors.BaseEdit).MenuManager = Me.BarManagerEdit
+        Me.BLookUpEditXpcZamestnanec.Name = "BLookUpEditXpcZamestnanec"
+        Me.BLookUpEditXpcZamestnanec.NoCriteriaAutoHodnota = False
+        Me.BLookUpEditXpcZamestnanec.NoUpAndDown = True
+        CType(Me.BLookUpEditXpcZamestnanec.Properties, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit).Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.BLookUpEditXpcZamestnanec.Size = New System.Drawing.Size(733, 20)
+        Me.BLookUpEditXpcZamestnanec.StyleController = Me.BLayoutControl1
+        Me.BLookUpEditXpcZamestnanec.TabIndex = 2
+        Me.BLookUpEditXpcZamestnanec.VypniTriBodkyTlacitka = True
+        '
+        'BTextEditRok
+        '
+        Me.BTextEditRok.EnterIndex = 0
+        Me.BTextEditRok.EnterStop = False
+        Me.BTextEditRok.HodnotaAutomatickyPamatat = False
+        Me.BTextEditRok.Location = New System.Drawing.Point(131, 40)
+        CType(Me.BTextEditRok, DevExpress.XtraEditors.BaseEdit).MenuManager = Me.BarManagerEdit
+        Me.BTextEditRok.Name = "BTextEditRok"
+        Me.BTextEditRok.NoUpAndDown = True
+        Me.BTextEditRok.ReadOnlyKeepNormalColors = True
+        Me.BTextEditRok.Size = New System.Drawing.Size(192, 20)
+        Me.BTextEditRok.StyleController = Me.BLayoutControl1
+        Me.BTextEditRok.TabIndex = 1
+        '
+        'LCZakladDane01
+        '
+        CType(Me.LCZakladDane01, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BCalcEditZakladDane01
+        Me.LCZakladDane01.Location = New System.Drawing.Point(60, 120)
+        Me.LCZakladDane01.Name = "LCZakladDane01"
+        Me.LCZakladDane01.Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 2, 2)
+        Me.LCZakladDane01.Size = New System.Drawing.Size(378, 24)
+        Me.LCZakladDane01.Text = "Základ dane"
+        CType(Me.LCZakladDane01, DevExpress.XtraLayout.LayoutControlItem).TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.LCZakladDane01.TextSize = New System.Drawing.Size(241, 13)
+        Me.LCZakladDane01.TextToControlDistance = 5
+        '
+        'LCSumaZdravotnik
+        '
+        CType(Me.LCSumaZdravotnik, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BCalcEditSumaZdravPracovnika
+        Me.LCSumaZdravotnik.Location = New System.Drawing.Point(60, 120)
+        Me.LCSumaZdravotnik.Name = "LCSumaZdravotnik"
+        Me.LCSumaZdravotnik.Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 2, 2)
+        Me.LCSumaZdravotnik.Size = New System.Drawing.Size(378, 24)
+        Me.LCSumaZdravotnik.Text = "Suma úhrad zdrav.prac."
+        CType(Me.LCSumaZdravotnik, DevExpress.XtraLayout.LayoutControlItem).TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.LCSumaZdravotnik.TextSize = New System.Drawing.Size(241, 13)
+        Me.LCSumaZdravotnik.TextToControlDistance = 5
+        '
+        'LCSDS
+        '
+        CType(Me.LCSDS, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BCalcEditPrispevkySDS
+        Me.LCSDS.Location = New System.Drawing.Point(129, 192)
+        Me.LCSDS.Name = "LCSDS"
+        Me.LCSDS.Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 2, 2)
+        Me.LCSDS.Size = New System.Drawing.Size(309, 24)
+        Me.LCSDS.Text = "príspevky SDS"
+        CType(Me.LCSDS, DevExpress.XtraLayout.LayoutControlItem).TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.LCSDS.TextSize = New System.Drawing.Size(172, 13)
+        Me.LCSDS.TextToControlDistance = 5
+        '
+        'LayoutControlGroup1
+        '
+        Me.LayoutControlGroup1.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+        Me.LayoutControlGroup1.GroupBordersVisible = False
+        Me.LayoutControlGroup1.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.TabbedControlGroup1})
+        Me.LayoutControlGroup1.Name = "Root"
+        Me.LayoutControlGroup1.OptionsItemText.TextToControlDistance = 5
+        Me.LayoutControlGroup1.Size = New System.Drawing.Size(884, 507)
+        Me.LayoutControlGroup1.TextVisible = False
+        '
+        'TabbedControlGroup1
+        '
+        Me.TabbedControlGroup1.Location = New System.Drawing.Point(0, 0)
+        Me.TabbedControlGroup1.Name = "TabbedControlGroup1"
+        Me.TabbedControlGroup1.SelectedTabPage = Me.LayoutControlGroup2
+        Me.TabbedControlGroup1.Size = New System.Drawing.Size(884, 507)
+        Me.TabbedControlGroup1.TabPages.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlGroup2, Me.LayoutControlGroup3})
+        '
+        'LayoutControlGroup2
+        '
+        Me.LayoutControlGroup2.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.EmptySpaceItem1, Me.LayoutControlGroup4})
+        Me.LayoutControlGroup2.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlGroup2.Name = "LayoutControlGroup2"
+        Me.LayoutControlGroup2.OptionsItemText.TextToControlDistance = 5
+        Me.LayoutControlGroup2.Size = New System.Drawing.Size(880, 480)
+        Me.LayoutControlGroup2.Text = "Nastavenie RZD"
+        '
+        'EmptySpaceItem1
+        '
+        Me.EmptySpaceItem1.AllowHotTrack = False
+        Me.EmptySpaceItem1.Location = New System.Drawing.Point(0, 182)
+        Me.EmptySpaceItem1.Name = "EmptySpaceItem1"
+        Me.EmptySpaceItem1.Size = New System.Drawing.Size(880, 298)
+        Me.EmptySpaceItem1.TextSize = New System.Drawing.Size(0, 0)
+        '
+        'LayoutControlGroup4
+        '
+        Me.LayoutControlGroup4.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LCRok, Me.LCZamestnanec, Me.LCZiadostRZD, Me.LCVykonanieRZD, Me.LCPracPomer, Me.CLDatumVykonanieRZD, Me.EmptySpaceItem6, Me.BLayoutControlItem9, Me.BLayoutControlItem1, Me.EmptySpaceItem9, Me.EmptySpaceItem10, Me.lciLabelOdoslanePotvrdenie})
+        Me.LayoutControlGroup4.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlGroup4.Name = "LayoutControlGroup4"
+        Me.LayoutControlGroup4.OptionsItemText.TextToControlDistance = 5
+        Me.LayoutControlGroup4.Padding = New DevExpress.XtraLayout.Utils.Padding(10, 10, 10, 10)
+        Me.LayoutControlGroup4.Size = New System.Drawing.Size(880, 182)
+        Me.LayoutControlGroup4.TextVisible = False
+        '
+        'LCRok
+        '
+        CType(Me.LCRok, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BTextEditRok
+        Me.LCRok.Location = New System.Drawing.Point(0, 0)
+        Me.LCRok.Name = "LCRok"
+        Me.LCRok.Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 2, 2)
+        Me.LCRok.Size = New System.Drawing.Size(313, 30)
+        Me.LCRok.Text = "RZD za rok"
+        CType(Me.LCRok, DevExpress.XtraLayout.LayoutControlItem).TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.LCRok.TextSize = New System.Drawing.Size(106, 13)
+        Me.LCRok.TextToControlDistance = 5
+        '
+        'LCZamestnanec
+        '
+        CType(Me.LCZamestnanec, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BLookUpEditXpcZamestnanec
+        Me.LCZamestnanec.Location = New System.Drawing.Point(0, 30)
+        Me.LCZamestnanec.Name = "LCZamestnanec"
+        Me.LCZamestnanec.Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 2, 2)
+        Me.LCZamestnanec.Size = New System.Drawing.Size(854, 24)
+        Me.LCZamestnanec.Text = "Zamestnanec"
+        CType(Me.LCZamestnanec, DevExpress.XtraLayout.LayoutControlItem).TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.LCZamestnanec.TextSize = New System.Drawing.Size(106, 13)
+        Me.LCZamestnanec.TextToControlDistance = 5
+        '
+        'LCZiadostRZD
+        '
+        CType(Me.LCZiadostRZD, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BCheckEditZiadostRZD
+        Me.LCZiadostRZD.Location = New System.Drawing.Point(0, 54)
+        Me.LCZiadostRZD.Name = "LCZiadostRZD"
+        Me.LCZiadostRZD.Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 2, 2)
+        Me.LCZiadostRZD.Size = New System.Drawing.Size(854, 24)
+        Me.LCZiadostRZD.TextSize = New System.Drawing.Size(0, 0)
+        Me.LCZiadostRZD.TextVisible = False
+        '
+        'LCVykonanieRZD
+        '
+        CType(Me.LCVykonanieRZD, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BCheckEditVykonaneRZD
+        Me.LCVykonanieRZD.Location = New System.Drawing.Point(0, 78)
+        Me.LCVykonanieRZD.Name = "LCVykonanieRZD"
+        Me.LCVykonanieRZD.Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 2, 2)
+        Me.LCVykonanieRZD.Size = New System.Drawing.Size(296, 24)
+        Me.LCVykonanieRZD.TextSize = New System.Drawing.Size(0, 0)
+        Me.LCVykonanieRZD.TextVisible = False
+        '
+        'LCPracPomer
+        '
+        CType(Me.LCPracPomer, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BLookUpEditXpcPracPomer
+        Me.LCPracPomer.Location = New System.Drawing.Point(296, 102)
+        Me.LCPracPomer.Name = "LCPracPomer"
+        Me.LCPracPomer.Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 2, 2)
+        Me.LCPracPomer.Size = New System.Drawing.Size(558, 24)
+        Me.LCPracPomer.Text = "Vyrovnanie dane vykonať na PP"
+        CType(Me.LCPracPomer, DevExpress.XtraLayout.LayoutControlItem).TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.LCPracPomer.TextSize = New System.Drawing.Size(154, 13)
+        Me.LCPracPomer.TextToControlDistance = 5
+        '
+        'CLDatumVykonanieRZD
+        '
+        CType(Me.CLDatumVykonanieRZD, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BDateEditDatumRZD
+        Me.CLDatumVykonanieRZD.Location = New System.Drawing.Point(0, 102)
+        Me.CLDatumVykonanieRZD.Name = "CLDatumVykonanieRZD"
+        Me.CLDatumVykonanieRZD.Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 2, 2)
+        Me.CLDatumVykonanieRZD.Size = New System.Drawing.Size(296, 24)
+        Me.CLDatumVykonanieRZD.Text = "Dátum vykonania RZD"
+        CType(Me.CLDatumVykonanieRZD, DevExpress.XtraLayout.LayoutControlItem).TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.CLDatumVykonanieRZD.TextSize = New System.Drawing.Size(106, 13)
+        Me.CLDatumVykonanieRZD.TextToControlDistance = 5
+        '
+        'EmptySpaceItem6
+        '
+        Me.EmptySpaceItem6.AllowHotTrack = False
+        Me.EmptySpaceItem6.Location = New System.Drawing.Point(313, 0)
+        Me.EmptySpaceItem6.Name = "EmptySpaceItem6"
+        Me.EmptySpaceItem6.Size = New System.Drawing.Size(29, 30)
+        Me.EmptySpaceItem6.TextSize = New System.Drawing.Size(0, 0)
+        '
+        'BLayoutControlItem9
+        '
+        CType(Me.BLayoutControlItem9, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BDateEditDatumDoruceniaRZD
+        Me.BLayoutControlItem9.Location = New System.Drawing.Point(433, 78)
+        Me.BLayoutControlItem9.Name = "BLayoutControlItem9"
+        Me.BLayoutControlItem9.Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 2, 2)
+        Me.BLayoutControlItem9.Size = New System.Drawing.Size(421, 24)
+        Me.BLayoutControlItem9.Text = "Dátum doručenia RZD"
+        CType(Me.BLayoutControlItem9, DevExpress.XtraLayout.LayoutControlItem).TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.BLayoutControlItem9.TextSize = New System.Drawing.Size(154, 20)
+        Me.BLayoutControlItem9.TextToControlDistance = 5
+        '
+        'BLayoutControlItem1
+        '
+        CType(Me.BLayoutControlItem1, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BCheckEditPosielaDvePercenta
+        Me.BLayoutControlItem1.Location = New System.Drawing.Point(0, 126)
+        Me.BLayoutControlItem1.Name = "BLayoutControlItem1"
+        Me.BLayoutControlItem1.Size = New System.Drawing.Size(272, 30)
+        Me.BLayoutControlItem1.TextSize = New System.Drawing.Size(0, 0)
+        Me.BLayoutControlItem1.TextVisible = False
+        '
+        'EmptySpaceItem9
+        '
+        Me.EmptySpaceItem9.AllowHotTrack = False
+        Me.EmptySpaceItem9.Location = New System.Drawing.Point(296, 78)
+        Me.EmptySpaceItem9.Name = "EmptySpaceItem9"
+        Me.EmptySpaceItem9.Size = New System.Drawing.Size(137, 24)
+        Me.EmptySpaceItem9.TextSize = New System.Drawing.Size(0, 0)
+        '
+        'EmptySpaceItem10
+        '
+        Me.EmptySpaceItem10.AllowHotTrack = False
+        Me.EmptySpaceItem10.Location = New System.Drawing.Point(272, 126)
+        Me.EmptySpaceItem10.Name = "EmptySpaceItem10"
+        Me.EmptySpaceItem10.Size = New System.Drawing.Size(582, 30)
+        Me.EmptySpaceItem10.TextSize = New System.Drawing.Size(0, 0)
+        '
+        'lciLabelOdoslanePotvrdenie
+        '
+        CType(Me.lciLabelOdoslanePotvrdenie, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BLabel1
+        Me.lciLabelOdoslanePotvrdenie.Location = New System.Drawing.Point(342, 0)
+        Me.lciLabelOdoslanePotvrdenie.Name = "lciLabelOdoslanePotvrdenie"
+        Me.lciLabelOdoslanePotvrdenie.Size = New System.Drawing.Size(512, 30)
+        Me.lciLabelOdoslanePotvrdenie.TextSize = New System.Drawing.Size(0, 0)
+        Me.lciLabelOdoslanePotvrdenie.TextVisible = False
+        '
+        'LayoutControlGroup3
+        '
+        Me.LayoutControlGroup3.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlGroup5, Me.LayoutControlItem16})
+        Me.LayoutControlGroup3.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlGroup3.Name = "LayoutControlGroup3"
+        Me.LayoutControlGroup3.OptionsItemText.TextToControlDistance = 5
+        Me.LayoutControlGroup3.Size = New System.Drawing.Size(880, 480)
+        Me.LayoutControlGroup3.Text = "Ročné zúčtovanie dane"
+        '
+        'LayoutControlGroup5
+        '
+        Me.LayoutControlGroup5.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LCUhrnPrijmov, Me.LCZTohoDohody, Me.LCUhrnPoistneho, Me.LCSocialne, Me.LCZdravotne, Me.LCZakladDane03, Me.LCNaDanovnika, Me.SimpleLabelItem1, Me.LCNaManzelku, Me.LCDDS, Me.LCNezdanitelneSpolu, Me.LCZdanitelnaMzda, Me.LCDan, Me.LCZDNaZamPremiu,
+                                                    Me.LCPocMesZamPremia, Me.LCZamestnaneckaPremia, Me.EmptySpaceItem5, Me.EmptySpaceItem7, Me.SimpleLabelItem2, Me.EmptySpaceItem2, Me.LCNarokNaDB, Me.LCDBVyplateny, Me.LCDBNaVyplatenie, Me.LCDBNaVyplatenieZnizODan, Me.LCDBNaVybratie, Me.BLayoutControlItem3, Me.BLayoutControlItem4, Me.BLayoutControlItem5,
+                                                    Me.BLayoutControlItem6, Me.LCUhrnPreddavkov, Me.LCNedoplatokDane, Me.LCPreplatokDane, Me.LCDanNaUhradu, Me.LCDanovyPreplatok, Me.LCZamtelVyberieSumu, Me.LCZamtelVyplatiSumu, Me.EmptySpaceItem3, Me.BLayoutControlItem2, Me.BLayoutControlItem8, Me.EmptySpaceItem4, Me.BLayoutControlItem10,
+                                                    Me.BLayoutControlItem11, Me.LCZamPremiaNesprVypl, Me.LayoutControlItem1, Me.BLayoutControlItem13})
+        Me.LayoutControlGroup5.Location = New System.Drawing.Point(0, 32)
+        Me.LayoutControlGroup5.Name = "LayoutControlGroup5"
+        Me.LayoutControlGroup5.OptionsItemText.TextToControlDistance = 5
+        Me.LayoutControlGroup5.Padding = New DevExpress.XtraLayout.Utils.Padding(10, 10, 10, 10)
+        Me.LayoutControlGroup5.Size = New System.Drawing.Size(880, 448)
+        Me.LayoutControlGroup5.TextVisible = False
+        '
+        'LCUhrnPrijmov
+        '
+        CType(Me.LCUhrnPrijmov, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BCalcEditUhrnPrijmov
+        Me.LCUhrnPrijmov.Location = New System.Drawing.Point(0, 0)
+        Me.LCUhrnPrijmov.Name = "LCUhrnPrijmov"
+        Me.LCUhrnPrijmov.Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 2, 2)
+        Me.LCUhrnPrijmov.Size = New System.Drawing.Size(434, 24)
+        Me.LCUhrnPrijmov.Text = "01 - Úhrn zúčtovaných a vypl. príjmov"
+        CType(Me.LCUhrnPrijmov, DevExpress.XtraLayout.LayoutControlItem).TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.LCUhrnPrijmov.TextSize = New System.Drawing.Size(230, 13)
+        Me.LCUhrnPrijmov.TextToControlDistance = 5
+        '
+        'LCZTohoDohody
+        '
+        CType(Me.LCZTohoDohody, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BCalcEditUhrnDohody
+        Me.LCZTohoDohody.Location = New System.Drawing.Point(61, 24)
+        Me.LCZTohoDohody.Name = "LCZTohoDohody"
+        Me.LCZTohoDohody.Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 2, 2)
+        Me.LCZTohoDohody.Size = New System.Drawing.Size(373, 24)
+        Me.LCZTohoDohody.Text = "01a - z toho dohody"
+        CType(Me.LCZTohoDohody, DevExpress.XtraLayout.LayoutControlItem).TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.LCZTohoDohody.TextSize = New System.Drawing.Size(170, 13)
+        Me.LCZTohoDohody.TextToControlDistance = 5
+        '
+        'LCUhrnPoistneho
+        '
+        CType(Me.LCUhrnPoistneho, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BCalcEditPoistne
+        Me.LCUhrnPoistneho.Location = New System.Drawing.Point(0, 48)
+        Me.LCUhrnPoistneho.Name = "LCUhrnPoistneho"
+        Me.LCUhrnPoistneho.Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 2, 2)
+        Me.LCUhrnPoistneho.Size = New System.Drawing.Size(434, 24)
+        Me.LCUhrnPoistneho.Text = "02 - Úhrn poistného"
+        CType(Me.LCUhrnPoistneho, DevExpress.XtraLayout.LayoutControlItem).TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.LCUhrnPoistneho.TextSize = New System.Drawing.Size(230, 13)
+        Me.LCUhrnPoistneho.TextToControlDistance = 5
+        '
+        'LCSocialne
+        '
+        CType(Me.LCSocialne, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BCalcEditSocialne
+        Me.LCSocialne.Location = New System.Drawing.Point(61, 72)
+        Me.LCSocialne.Name = "LCSocialne"
+        Me.LCSocialne.Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 2, 2)
+        Me.LCSocialne.Size = New System.Drawing.Size(373, 24)
+        Me.LCSocialne.Text = "02a - sociálne poistenie"
+        CType(Me.LCSocialne, DevExpress.XtraLayout.LayoutControlItem).TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.LCSocialne.TextSize = New System.Drawing.Size(170, 13)
+        Me.LCSocialne.TextToControlDistance = 5
+        '
+        'LCZdravotne
+        '
+        CType(Me.LCZdravotne, DevExpress.XtraLayout.LayoutControlItem).Control = Me.BCalcEditZdravotne
+        Me.LCZdravotne.Location = New System.Drawing.Point(61, 96)
+        Me.LCZdravotne.Name = "LCZdravotne"
+        Me.LCZdravotne.Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 2, 2)
+        Me.LCZdravotne.Size = New System.Drawing.Size(373, 24)
+    End Sub
+
+End Class
+End Namespace

@@ -1,0 +1,581 @@
+Namespace EcoSun.Win.Pam
+Partial Public Class EditSocPoistovnaOdvody
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart2()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(EditSocPoistovnaOdvody))
+        CType(Me.BLayoutControl3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BLayoutControl3.SuspendLayout()
+        CType(Me.BCalcEditSpOdvodZamestnavatelZnizeny.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BCalcEditSpOdvodZamestnanecZnizeny.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BCalcEditSpOdvodZamestnavatel.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BCalcEditSpOdvodZamestnanec.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BCalcEditSpMaximalnyVZ.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BCalcEditSpMinimalnyVZ.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlGroup3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem9, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlGroup10, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem39, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem41, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem43, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem45, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.XtraTabPage3.SuspendLayout()
+        CType(Me.BLayoutControl4, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BLayoutControl4.SuspendLayout()
+        CType(Me.BCalcEditIpOdvodZamestnavatelZnizeny.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BCalcEditIpOdvodZamestnanecZnizeny.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BCalcEditIpOdvodZamestnavatel.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BCalcEditIpOdvodZamestnanec.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BCalcEditIpMaximalnyVZ.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BCalcEditIpMinimalnyVZ.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlGroup4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem11, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem13, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlGroup11, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem47, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem49, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem51, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem53, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.XtraTabPage4.SuspendLayout()
+        CType(Me.BLayoutControl5, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BLayoutControl5.SuspendLayout()
+        CType(Me.BCalcEditPvnOdvodZamestnavatelZnizeny.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BCalcEditPvnOdvodZamestnanecZnizeny.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BLayoutControl3
+        '
+        Me.BLayoutControl3.Controls.Add(Me.BCalcEditSpOdvodZamestnavatelZnizeny)
+        Me.BLayoutControl3.Controls.Add(Me.BCalcEditSpOdvodZamestnanecZnizeny)
+        Me.BLayoutControl3.Controls.Add(Me.BCalcEditSpOdvodZamestnavatel)
+        Me.BLayoutControl3.Controls.Add(Me.BCalcEditSpOdvodZamestnanec)
+        Me.BLayoutControl3.Controls.Add(Me.BCalcEditSpMaximalnyVZ)
+        Me.BLayoutControl3.Controls.Add(Me.BCalcEditSpMinimalnyVZ)
+        resources.ApplyResources(Me.BLayoutControl3, "BLayoutControl3")
+        Me.BLayoutControl3.Name = "BLayoutControl3"
+        Me.BLayoutControl3.OptionsFocus.AllowFocusGroups = False
+        Me.BLayoutControl3.OptionsView.UseSkinIndents = False
+        Me.BLayoutControl3.Root = Me.LayoutControlGroup3
+        '
+        'BCalcEditSpOdvodZamestnavatelZnizeny
+        '
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.EnterIndex = 0
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.EnterMoveNextControl = True
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.EnterStop = False
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.HodnotaAutomatickyPamatat = False
+        resources.ApplyResources(Me.BCalcEditSpOdvodZamestnavatelZnizeny, "BCalcEditSpOdvodZamestnavatelZnizeny")
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.MenuManager = Me.BarManagerEdit
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.Name = "BCalcEditSpOdvodZamestnavatelZnizeny"
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.NemenitDisabledColor = False
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.NezobrazovatKalkulacku = True
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.NezobrazovatNulu = False
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("BCalcEditSpOdvodZamestnavatelZnizeny.Properties.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.Properties.DisplayFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.Properties.EditFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.Properties.Mask.EditMask = resources.GetString("BCalcEditSpOdvodZamestnavatelZnizeny.Properties.Mask.EditMask")
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.Properties.Precision = 2
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.StyleController = Me.BLayoutControl3
+        Me.BCalcEditSpOdvodZamestnavatelZnizeny.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditSpOdvodZamestnanecZnizeny
+        '
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.EnterIndex = 0
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.EnterMoveNextControl = True
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.EnterStop = False
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.HodnotaAutomatickyPamatat = False
+        resources.ApplyResources(Me.BCalcEditSpOdvodZamestnanecZnizeny, "BCalcEditSpOdvodZamestnanecZnizeny")
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.MenuManager = Me.BarManagerEdit
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.Name = "BCalcEditSpOdvodZamestnanecZnizeny"
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.NemenitDisabledColor = False
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.NezobrazovatKalkulacku = True
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.NezobrazovatNulu = False
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("BCalcEditSpOdvodZamestnanecZnizeny.Properties.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.Properties.DisplayFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.Properties.EditFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.Properties.Mask.EditMask = resources.GetString("BCalcEditSpOdvodZamestnanecZnizeny.Properties.Mask.EditMask")
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.Properties.Precision = 2
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.StyleController = Me.BLayoutControl3
+        Me.BCalcEditSpOdvodZamestnanecZnizeny.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditSpOdvodZamestnavatel
+        '
+        Me.BCalcEditSpOdvodZamestnavatel.EnterIndex = 0
+        Me.BCalcEditSpOdvodZamestnavatel.EnterMoveNextControl = True
+        Me.BCalcEditSpOdvodZamestnavatel.EnterStop = False
+        Me.BCalcEditSpOdvodZamestnavatel.HodnotaAutomatickyPamatat = False
+        resources.ApplyResources(Me.BCalcEditSpOdvodZamestnavatel, "BCalcEditSpOdvodZamestnavatel")
+        Me.BCalcEditSpOdvodZamestnavatel.MenuManager = Me.BarManagerEdit
+        Me.BCalcEditSpOdvodZamestnavatel.Name = "BCalcEditSpOdvodZamestnavatel"
+        Me.BCalcEditSpOdvodZamestnavatel.NemenitDisabledColor = False
+        Me.BCalcEditSpOdvodZamestnavatel.NezobrazovatKalkulacku = True
+        Me.BCalcEditSpOdvodZamestnavatel.NezobrazovatNulu = False
+        Me.BCalcEditSpOdvodZamestnavatel.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("BCalcEditSpOdvodZamestnavatel.Properties.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.BCalcEditSpOdvodZamestnavatel.Properties.DisplayFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditSpOdvodZamestnavatel.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditSpOdvodZamestnavatel.Properties.EditFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditSpOdvodZamestnavatel.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditSpOdvodZamestnavatel.Properties.Mask.EditMask = resources.GetString("BCalcEditSpOdvodZamestnavatel.Properties.Mask.EditMask")
+        Me.BCalcEditSpOdvodZamestnavatel.Properties.Precision = 2
+        Me.BCalcEditSpOdvodZamestnavatel.StyleController = Me.BLayoutControl3
+        Me.BCalcEditSpOdvodZamestnavatel.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditSpOdvodZamestnanec
+        '
+        Me.BCalcEditSpOdvodZamestnanec.EnterIndex = 0
+        Me.BCalcEditSpOdvodZamestnanec.EnterMoveNextControl = True
+        Me.BCalcEditSpOdvodZamestnanec.EnterStop = False
+        Me.BCalcEditSpOdvodZamestnanec.HodnotaAutomatickyPamatat = False
+        resources.ApplyResources(Me.BCalcEditSpOdvodZamestnanec, "BCalcEditSpOdvodZamestnanec")
+        Me.BCalcEditSpOdvodZamestnanec.MenuManager = Me.BarManagerEdit
+        Me.BCalcEditSpOdvodZamestnanec.Name = "BCalcEditSpOdvodZamestnanec"
+        Me.BCalcEditSpOdvodZamestnanec.NemenitDisabledColor = False
+        Me.BCalcEditSpOdvodZamestnanec.NezobrazovatKalkulacku = True
+        Me.BCalcEditSpOdvodZamestnanec.NezobrazovatNulu = False
+        Me.BCalcEditSpOdvodZamestnanec.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("BCalcEditSpOdvodZamestnanec.Properties.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.BCalcEditSpOdvodZamestnanec.Properties.DisplayFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditSpOdvodZamestnanec.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditSpOdvodZamestnanec.Properties.EditFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditSpOdvodZamestnanec.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditSpOdvodZamestnanec.Properties.Mask.EditMask = resources.GetString("BCalcEditSpOdvodZamestnanec.Properties.Mask.EditMask")
+        Me.BCalcEditSpOdvodZamestnanec.Properties.Precision = 2
+        Me.BCalcEditSpOdvodZamestnanec.StyleController = Me.BLayoutControl3
+        Me.BCalcEditSpOdvodZamestnanec.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditSpMaximalnyVZ
+        '
+        Me.BCalcEditSpMaximalnyVZ.EnterIndex = 0
+        Me.BCalcEditSpMaximalnyVZ.EnterMoveNextControl = True
+        Me.BCalcEditSpMaximalnyVZ.EnterStop = False
+        Me.BCalcEditSpMaximalnyVZ.HodnotaAutomatickyPamatat = False
+        resources.ApplyResources(Me.BCalcEditSpMaximalnyVZ, "BCalcEditSpMaximalnyVZ")
+        Me.BCalcEditSpMaximalnyVZ.MenuManager = Me.BarManagerEdit
+        Me.BCalcEditSpMaximalnyVZ.Name = "BCalcEditSpMaximalnyVZ"
+        Me.BCalcEditSpMaximalnyVZ.NemenitDisabledColor = False
+        Me.BCalcEditSpMaximalnyVZ.NezobrazovatKalkulacku = True
+        Me.BCalcEditSpMaximalnyVZ.NezobrazovatNulu = False
+        Me.BCalcEditSpMaximalnyVZ.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("BCalcEditSpMaximalnyVZ.Properties.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.BCalcEditSpMaximalnyVZ.Properties.DisplayFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditSpMaximalnyVZ.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditSpMaximalnyVZ.Properties.EditFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditSpMaximalnyVZ.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditSpMaximalnyVZ.Properties.Mask.EditMask = resources.GetString("BCalcEditSpMaximalnyVZ.Properties.Mask.EditMask")
+        Me.BCalcEditSpMaximalnyVZ.Properties.Precision = 2
+        Me.BCalcEditSpMaximalnyVZ.StyleController = Me.BLayoutControl3
+        Me.BCalcEditSpMaximalnyVZ.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditSpMinimalnyVZ
+        '
+        Me.BCalcEditSpMinimalnyVZ.EnterIndex = 0
+        Me.BCalcEditSpMinimalnyVZ.EnterMoveNextControl = True
+        Me.BCalcEditSpMinimalnyVZ.EnterStop = False
+        Me.BCalcEditSpMinimalnyVZ.HodnotaAutomatickyPamatat = False
+        resources.ApplyResources(Me.BCalcEditSpMinimalnyVZ, "BCalcEditSpMinimalnyVZ")
+        Me.BCalcEditSpMinimalnyVZ.MenuManager = Me.BarManagerEdit
+        Me.BCalcEditSpMinimalnyVZ.Name = "BCalcEditSpMinimalnyVZ"
+        Me.BCalcEditSpMinimalnyVZ.NemenitDisabledColor = False
+        Me.BCalcEditSpMinimalnyVZ.NezobrazovatKalkulacku = True
+        Me.BCalcEditSpMinimalnyVZ.NezobrazovatNulu = False
+        Me.BCalcEditSpMinimalnyVZ.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("BCalcEditSpMinimalnyVZ.Properties.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.BCalcEditSpMinimalnyVZ.Properties.DisplayFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditSpMinimalnyVZ.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditSpMinimalnyVZ.Properties.EditFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditSpMinimalnyVZ.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditSpMinimalnyVZ.Properties.Mask.EditMask = resources.GetString("BCalcEditSpMinimalnyVZ.Properties.Mask.EditMask")
+        Me.BCalcEditSpMinimalnyVZ.Properties.Precision = 2
+        Me.BCalcEditSpMinimalnyVZ.StyleController = Me.BLayoutControl3
+        Me.BCalcEditSpMinimalnyVZ.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'LayoutControlGroup3
+        '
+        resources.ApplyResources(Me.LayoutControlGroup3, "LayoutControlGroup3")
+        Me.LayoutControlGroup3.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.True
+        Me.LayoutControlGroup3.GroupBordersVisible = False
+        Me.LayoutControlGroup3.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem7, Me.LayoutControlItem9, Me.LayoutControlGroup10})
+        Me.LayoutControlGroup3.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlGroup3.Name = "LayoutControlGroup3"
+        Me.LayoutControlGroup3.OptionsItemText.TextToControlDistance = 5
+        Me.LayoutControlGroup3.Size = New System.Drawing.Size(551, 168)
+        Me.LayoutControlGroup3.TextVisible = False
+        '
+        'LayoutControlItem7
+        '
+        Me.LayoutControlItem7.Control = Me.BCalcEditSpMinimalnyVZ
+        resources.ApplyResources(Me.LayoutControlItem7, "LayoutControlItem7")
+        Me.LayoutControlItem7.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem7.Name = "LayoutControlItem7"
+        Me.LayoutControlItem7.Size = New System.Drawing.Size(275, 30)
+        Me.LayoutControlItem7.TextSize = New System.Drawing.Size(117, 13)
+        '
+        'LayoutControlItem9
+        '
+        Me.LayoutControlItem9.Control = Me.BCalcEditSpMaximalnyVZ
+        resources.ApplyResources(Me.LayoutControlItem9, "LayoutControlItem9")
+        Me.LayoutControlItem9.Location = New System.Drawing.Point(275, 0)
+        Me.LayoutControlItem9.Name = "LayoutControlItem9"
+        Me.LayoutControlItem9.Size = New System.Drawing.Size(276, 30)
+        Me.LayoutControlItem9.TextSize = New System.Drawing.Size(117, 13)
+        '
+        'LayoutControlGroup10
+        '
+        Me.LayoutControlGroup10.AppearanceGroup.Font = CType(resources.GetObject("LayoutControlGroup10.AppearanceGroup.Font"), System.Drawing.Font)
+        Me.LayoutControlGroup10.AppearanceGroup.Options.UseFont = True
+        resources.ApplyResources(Me.LayoutControlGroup10, "LayoutControlGroup10")
+        Me.LayoutControlGroup10.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem39, Me.LayoutControlItem41, Me.LayoutControlItem43, Me.LayoutControlItem45})
+        Me.LayoutControlGroup10.Location = New System.Drawing.Point(0, 30)
+        Me.LayoutControlGroup10.Name = "LayoutControlGroup10"
+        Me.LayoutControlGroup10.OptionsItemText.TextToControlDistance = 5
+        Me.LayoutControlGroup10.Size = New System.Drawing.Size(551, 138)
+        '
+        'LayoutControlItem39
+        '
+        Me.LayoutControlItem39.Control = Me.BCalcEditSpOdvodZamestnanec
+        resources.ApplyResources(Me.LayoutControlItem39, "LayoutControlItem39")
+        Me.LayoutControlItem39.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem39.Name = "LayoutControlItem39"
+        Me.LayoutControlItem39.Size = New System.Drawing.Size(272, 30)
+        Me.LayoutControlItem39.TextSize = New System.Drawing.Size(117, 13)
+        '
+        'LayoutControlItem41
+        '
+        Me.LayoutControlItem41.Control = Me.BCalcEditSpOdvodZamestnavatel
+        resources.ApplyResources(Me.LayoutControlItem41, "LayoutControlItem41")
+        Me.LayoutControlItem41.Location = New System.Drawing.Point(272, 0)
+        Me.LayoutControlItem41.Name = "LayoutControlItem41"
+        Me.LayoutControlItem41.Size = New System.Drawing.Size(273, 30)
+        Me.LayoutControlItem41.TextSize = New System.Drawing.Size(117, 13)
+        '
+        'LayoutControlItem43
+        '
+        Me.LayoutControlItem43.Control = Me.BCalcEditSpOdvodZamestnanecZnizeny
+        resources.ApplyResources(Me.LayoutControlItem43, "LayoutControlItem43")
+        Me.LayoutControlItem43.Location = New System.Drawing.Point(0, 30)
+        Me.LayoutControlItem43.Name = "LayoutControlItem43"
+        Me.LayoutControlItem43.Size = New System.Drawing.Size(272, 84)
+        Me.LayoutControlItem43.TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.LayoutControlItem43.TextSize = New System.Drawing.Size(184, 13)
+        Me.LayoutControlItem43.TextToControlDistance = 5
+        '
+        'LayoutControlItem45
+        '
+        Me.LayoutControlItem45.Control = Me.BCalcEditSpOdvodZamestnavatelZnizeny
+        resources.ApplyResources(Me.LayoutControlItem45, "LayoutControlItem45")
+        Me.LayoutControlItem45.Location = New System.Drawing.Point(272, 30)
+        Me.LayoutControlItem45.Name = "LayoutControlItem45"
+        Me.LayoutControlItem45.Size = New System.Drawing.Size(273, 84)
+        Me.LayoutControlItem45.TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.LayoutControlItem45.TextSize = New System.Drawing.Size(199, 13)
+        Me.LayoutControlItem45.TextToControlDistance = 5
+        '
+        'XtraTabPage3
+        '
+        Me.XtraTabPage3.Controls.Add(Me.BLayoutControl4)
+        Me.XtraTabPage3.Name = "XtraTabPage3"
+        Me.XtraTabPage3.PageVisibleByUser = True
+        Me.XtraTabPage3.PageVisibleOnFirstStart = True
+        Me.XtraTabPage3.RefreshPanelDataOnDeactivate = False
+        resources.ApplyResources(Me.XtraTabPage3, "XtraTabPage3")
+        Me.XtraTabPage3.Visibility = True
+        '
+        'BLayoutControl4
+        '
+        Me.BLayoutControl4.Controls.Add(Me.BCalcEditIpOdvodZamestnavatelZnizeny)
+        Me.BLayoutControl4.Controls.Add(Me.BCalcEditIpOdvodZamestnanecZnizeny)
+        Me.BLayoutControl4.Controls.Add(Me.BCalcEditIpOdvodZamestnavatel)
+        Me.BLayoutControl4.Controls.Add(Me.BCalcEditIpOdvodZamestnanec)
+        Me.BLayoutControl4.Controls.Add(Me.BCalcEditIpMaximalnyVZ)
+        Me.BLayoutControl4.Controls.Add(Me.BCalcEditIpMinimalnyVZ)
+        resources.ApplyResources(Me.BLayoutControl4, "BLayoutControl4")
+        Me.BLayoutControl4.Name = "BLayoutControl4"
+        Me.BLayoutControl4.OptionsFocus.AllowFocusGroups = False
+        Me.BLayoutControl4.OptionsView.UseSkinIndents = False
+        Me.BLayoutControl4.Root = Me.LayoutControlGroup4
+        '
+        'BCalcEditIpOdvodZamestnavatelZnizeny
+        '
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.EnterIndex = 0
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.EnterMoveNextControl = True
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.EnterStop = False
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.HodnotaAutomatickyPamatat = False
+        resources.ApplyResources(Me.BCalcEditIpOdvodZamestnavatelZnizeny, "BCalcEditIpOdvodZamestnavatelZnizeny")
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.MenuManager = Me.BarManagerEdit
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.Name = "BCalcEditIpOdvodZamestnavatelZnizeny"
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.NemenitDisabledColor = False
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.NezobrazovatKalkulacku = True
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.NezobrazovatNulu = False
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("BCalcEditIpOdvodZamestnavatelZnizeny.Properties.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.Properties.DisplayFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.Properties.EditFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.Properties.Mask.EditMask = resources.GetString("BCalcEditIpOdvodZamestnavatelZnizeny.Properties.Mask.EditMask")
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.Properties.Precision = 2
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.StyleController = Me.BLayoutControl4
+        Me.BCalcEditIpOdvodZamestnavatelZnizeny.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditIpOdvodZamestnanecZnizeny
+        '
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.EnterIndex = 0
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.EnterMoveNextControl = True
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.EnterStop = False
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.HodnotaAutomatickyPamatat = False
+        resources.ApplyResources(Me.BCalcEditIpOdvodZamestnanecZnizeny, "BCalcEditIpOdvodZamestnanecZnizeny")
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.MenuManager = Me.BarManagerEdit
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.Name = "BCalcEditIpOdvodZamestnanecZnizeny"
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.NemenitDisabledColor = False
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.NezobrazovatKalkulacku = True
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.NezobrazovatNulu = False
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("BCalcEditIpOdvodZamestnanecZnizeny.Properties.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.Properties.DisplayFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.Properties.EditFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.Properties.Mask.EditMask = resources.GetString("BCalcEditIpOdvodZamestnanecZnizeny.Properties.Mask.EditMask")
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.Properties.Precision = 2
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.StyleController = Me.BLayoutControl4
+        Me.BCalcEditIpOdvodZamestnanecZnizeny.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditIpOdvodZamestnavatel
+        '
+        Me.BCalcEditIpOdvodZamestnavatel.EnterIndex = 0
+        Me.BCalcEditIpOdvodZamestnavatel.EnterMoveNextControl = True
+        Me.BCalcEditIpOdvodZamestnavatel.EnterStop = False
+        Me.BCalcEditIpOdvodZamestnavatel.HodnotaAutomatickyPamatat = False
+        resources.ApplyResources(Me.BCalcEditIpOdvodZamestnavatel, "BCalcEditIpOdvodZamestnavatel")
+        Me.BCalcEditIpOdvodZamestnavatel.MenuManager = Me.BarManagerEdit
+        Me.BCalcEditIpOdvodZamestnavatel.Name = "BCalcEditIpOdvodZamestnavatel"
+        Me.BCalcEditIpOdvodZamestnavatel.NemenitDisabledColor = False
+        Me.BCalcEditIpOdvodZamestnavatel.NezobrazovatKalkulacku = True
+        Me.BCalcEditIpOdvodZamestnavatel.NezobrazovatNulu = False
+        Me.BCalcEditIpOdvodZamestnavatel.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("BCalcEditIpOdvodZamestnavatel.Properties.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.BCalcEditIpOdvodZamestnavatel.Properties.DisplayFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditIpOdvodZamestnavatel.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditIpOdvodZamestnavatel.Properties.EditFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditIpOdvodZamestnavatel.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditIpOdvodZamestnavatel.Properties.Mask.EditMask = resources.GetString("BCalcEditIpOdvodZamestnavatel.Properties.Mask.EditMask")
+        Me.BCalcEditIpOdvodZamestnavatel.Properties.Precision = 2
+        Me.BCalcEditIpOdvodZamestnavatel.StyleController = Me.BLayoutControl4
+        Me.BCalcEditIpOdvodZamestnavatel.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditIpOdvodZamestnanec
+        '
+        Me.BCalcEditIpOdvodZamestnanec.EnterIndex = 0
+        Me.BCalcEditIpOdvodZamestnanec.EnterMoveNextControl = True
+        Me.BCalcEditIpOdvodZamestnanec.EnterStop = False
+        Me.BCalcEditIpOdvodZamestnanec.HodnotaAutomatickyPamatat = False
+        resources.ApplyResources(Me.BCalcEditIpOdvodZamestnanec, "BCalcEditIpOdvodZamestnanec")
+        Me.BCalcEditIpOdvodZamestnanec.MenuManager = Me.BarManagerEdit
+        Me.BCalcEditIpOdvodZamestnanec.Name = "BCalcEditIpOdvodZamestnanec"
+        Me.BCalcEditIpOdvodZamestnanec.NemenitDisabledColor = False
+        Me.BCalcEditIpOdvodZamestnanec.NezobrazovatKalkulacku = True
+        Me.BCalcEditIpOdvodZamestnanec.NezobrazovatNulu = False
+        Me.BCalcEditIpOdvodZamestnanec.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("BCalcEditIpOdvodZamestnanec.Properties.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.BCalcEditIpOdvodZamestnanec.Properties.DisplayFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditIpOdvodZamestnanec.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditIpOdvodZamestnanec.Properties.EditFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditIpOdvodZamestnanec.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditIpOdvodZamestnanec.Properties.Mask.EditMask = resources.GetString("BCalcEditIpOdvodZamestnanec.Properties.Mask.EditMask")
+        Me.BCalcEditIpOdvodZamestnanec.Properties.Precision = 2
+        Me.BCalcEditIpOdvodZamestnanec.StyleController = Me.BLayoutControl4
+        Me.BCalcEditIpOdvodZamestnanec.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditIpMaximalnyVZ
+        '
+        Me.BCalcEditIpMaximalnyVZ.EnterIndex = 0
+        Me.BCalcEditIpMaximalnyVZ.EnterMoveNextControl = True
+        Me.BCalcEditIpMaximalnyVZ.EnterStop = False
+        Me.BCalcEditIpMaximalnyVZ.HodnotaAutomatickyPamatat = False
+        resources.ApplyResources(Me.BCalcEditIpMaximalnyVZ, "BCalcEditIpMaximalnyVZ")
+        Me.BCalcEditIpMaximalnyVZ.MenuManager = Me.BarManagerEdit
+        Me.BCalcEditIpMaximalnyVZ.Name = "BCalcEditIpMaximalnyVZ"
+        Me.BCalcEditIpMaximalnyVZ.NemenitDisabledColor = False
+        Me.BCalcEditIpMaximalnyVZ.NezobrazovatKalkulacku = True
+        Me.BCalcEditIpMaximalnyVZ.NezobrazovatNulu = False
+        Me.BCalcEditIpMaximalnyVZ.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("BCalcEditIpMaximalnyVZ.Properties.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.BCalcEditIpMaximalnyVZ.Properties.DisplayFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditIpMaximalnyVZ.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditIpMaximalnyVZ.Properties.EditFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditIpMaximalnyVZ.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditIpMaximalnyVZ.Properties.Mask.EditMask = resources.GetString("BCalcEditIpMaximalnyVZ.Properties.Mask.EditMask")
+        Me.BCalcEditIpMaximalnyVZ.Properties.Precision = 2
+        Me.BCalcEditIpMaximalnyVZ.StyleController = Me.BLayoutControl4
+        Me.BCalcEditIpMaximalnyVZ.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditIpMinimalnyVZ
+        '
+        Me.BCalcEditIpMinimalnyVZ.EnterIndex = 0
+        Me.BCalcEditIpMinimalnyVZ.EnterMoveNextControl = True
+        Me.BCalcEditIpMinimalnyVZ.EnterStop = False
+        Me.BCalcEditIpMinimalnyVZ.HodnotaAutomatickyPamatat = False
+        resources.ApplyResources(Me.BCalcEditIpMinimalnyVZ, "BCalcEditIpMinimalnyVZ")
+        Me.BCalcEditIpMinimalnyVZ.MenuManager = Me.BarManagerEdit
+        Me.BCalcEditIpMinimalnyVZ.Name = "BCalcEditIpMinimalnyVZ"
+        Me.BCalcEditIpMinimalnyVZ.NemenitDisabledColor = False
+        Me.BCalcEditIpMinimalnyVZ.NezobrazovatKalkulacku = True
+        Me.BCalcEditIpMinimalnyVZ.NezobrazovatNulu = False
+        Me.BCalcEditIpMinimalnyVZ.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("BCalcEditIpMinimalnyVZ.Properties.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.BCalcEditIpMinimalnyVZ.Properties.DisplayFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditIpMinimalnyVZ.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditIpMinimalnyVZ.Properties.EditFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditIpMinimalnyVZ.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditIpMinimalnyVZ.Properties.Mask.EditMask = resources.GetString("BCalcEditIpMinimalnyVZ.Properties.Mask.EditMask")
+        Me.BCalcEditIpMinimalnyVZ.Properties.Precision = 2
+        Me.BCalcEditIpMinimalnyVZ.StyleController = Me.BLayoutControl4
+        Me.BCalcEditIpMinimalnyVZ.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'LayoutControlGroup4
+        '
+        resources.ApplyResources(Me.LayoutControlGroup4, "LayoutControlGroup4")
+        Me.LayoutControlGroup4.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.True
+        Me.LayoutControlGroup4.GroupBordersVisible = False
+        Me.LayoutControlGroup4.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem11, Me.LayoutControlItem13, Me.LayoutControlGroup11})
+        Me.LayoutControlGroup4.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlGroup4.Name = "LayoutControlGroup4"
+        Me.LayoutControlGroup4.OptionsItemText.TextToControlDistance = 5
+        Me.LayoutControlGroup4.Size = New System.Drawing.Size(551, 168)
+        Me.LayoutControlGroup4.TextVisible = False
+        '
+        'LayoutControlItem11
+        '
+        Me.LayoutControlItem11.Control = Me.BCalcEditIpMinimalnyVZ
+        resources.ApplyResources(Me.LayoutControlItem11, "LayoutControlItem11")
+        Me.LayoutControlItem11.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem11.Name = "LayoutControlItem11"
+        Me.LayoutControlItem11.Size = New System.Drawing.Size(275, 30)
+        Me.LayoutControlItem11.TextSize = New System.Drawing.Size(117, 13)
+        '
+        'LayoutControlItem13
+        '
+        Me.LayoutControlItem13.Control = Me.BCalcEditIpMaximalnyVZ
+        resources.ApplyResources(Me.LayoutControlItem13, "LayoutControlItem13")
+        Me.LayoutControlItem13.Location = New System.Drawing.Point(275, 0)
+        Me.LayoutControlItem13.Name = "LayoutControlItem13"
+        Me.LayoutControlItem13.Size = New System.Drawing.Size(276, 30)
+        Me.LayoutControlItem13.TextSize = New System.Drawing.Size(117, 13)
+        '
+        'LayoutControlGroup11
+        '
+        Me.LayoutControlGroup11.AppearanceGroup.Font = CType(resources.GetObject("LayoutControlGroup11.AppearanceGroup.Font"), System.Drawing.Font)
+        Me.LayoutControlGroup11.AppearanceGroup.Options.UseFont = True
+        resources.ApplyResources(Me.LayoutControlGroup11, "LayoutControlGroup11")
+        Me.LayoutControlGroup11.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem47, Me.LayoutControlItem49, Me.LayoutControlItem51, Me.LayoutControlItem53})
+        Me.LayoutControlGroup11.Location = New System.Drawing.Point(0, 30)
+        Me.LayoutControlGroup11.Name = "LayoutControlGroup11"
+        Me.LayoutControlGroup11.OptionsItemText.TextToControlDistance = 5
+        Me.LayoutControlGroup11.Size = New System.Drawing.Size(551, 138)
+        '
+        'LayoutControlItem47
+        '
+        Me.LayoutControlItem47.Control = Me.BCalcEditIpOdvodZamestnanec
+        resources.ApplyResources(Me.LayoutControlItem47, "LayoutControlItem47")
+        Me.LayoutControlItem47.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem47.Name = "LayoutControlItem47"
+        Me.LayoutControlItem47.Size = New System.Drawing.Size(272, 30)
+        Me.LayoutControlItem47.TextSize = New System.Drawing.Size(117, 13)
+        '
+        'LayoutControlItem49
+        '
+        Me.LayoutControlItem49.Control = Me.BCalcEditIpOdvodZamestnavatel
+        resources.ApplyResources(Me.LayoutControlItem49, "LayoutControlItem49")
+        Me.LayoutControlItem49.Location = New System.Drawing.Point(272, 0)
+        Me.LayoutControlItem49.Name = "LayoutControlItem49"
+        Me.LayoutControlItem49.Size = New System.Drawing.Size(273, 30)
+        Me.LayoutControlItem49.TextSize = New System.Drawing.Size(117, 13)
+        '
+        'LayoutControlItem51
+        '
+        Me.LayoutControlItem51.Control = Me.BCalcEditIpOdvodZamestnanecZnizeny
+        resources.ApplyResources(Me.LayoutControlItem51, "LayoutControlItem51")
+        Me.LayoutControlItem51.Location = New System.Drawing.Point(0, 30)
+        Me.LayoutControlItem51.Name = "LayoutControlItem51"
+        Me.LayoutControlItem51.Size = New System.Drawing.Size(272, 84)
+        Me.LayoutControlItem51.TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.LayoutControlItem51.TextSize = New System.Drawing.Size(184, 13)
+        Me.LayoutControlItem51.TextToControlDistance = 5
+        '
+        'LayoutControlItem53
+        '
+        Me.LayoutControlItem53.Control = Me.BCalcEditIpOdvodZamestnavatelZnizeny
+        resources.ApplyResources(Me.LayoutControlItem53, "LayoutControlItem53")
+        Me.LayoutControlItem53.Location = New System.Drawing.Point(272, 30)
+        Me.LayoutControlItem53.Name = "LayoutControlItem53"
+        Me.LayoutControlItem53.Size = New System.Drawing.Size(273, 84)
+        Me.LayoutControlItem53.TextAlignMode = DevExpress.XtraLayout.TextAlignModeItem.CustomSize
+        Me.LayoutControlItem53.TextSize = New System.Drawing.Size(199, 13)
+        Me.LayoutControlItem53.TextToControlDistance = 5
+        '
+        'XtraTabPage4
+        '
+        Me.XtraTabPage4.Controls.Add(Me.BLayoutControl5)
+        Me.XtraTabPage4.Name = "XtraTabPage4"
+        Me.XtraTabPage4.PageVisibleByUser = True
+        Me.XtraTabPage4.PageVisibleOnFirstStart = True
+        Me.XtraTabPage4.RefreshPanelDataOnDeactivate = False
+        resources.ApplyResources(Me.XtraTabPage4, "XtraTabPage4")
+        Me.XtraTabPage4.Visibility = True
+        '
+        'BLayoutControl5
+        '
+        Me.BLayoutControl5.Controls.Add(Me.BCalcEditPvnOdvodZamestnavatelZnizeny)
+        Me.BLayoutControl5.Controls.Add(Me.BCalcEditPvnOdvodZamestnanecZnizeny)
+        Me.BLayoutControl5.Controls.Add(Me.BCalcEditPvnOdvodZamestnavatel)
+        Me.BLayoutControl5.Controls.Add(Me.BCalcEditPvnOdvodZamestnanec)
+        Me.BLayoutControl5.Controls.Add(Me.BCalcEditPvnMaximalnyVZ)
+        Me.BLayoutControl5.Controls.Add(Me.BCalcEditPvnMinimalnyVZ)
+        resources.ApplyResources(Me.BLayoutControl5, "BLayoutControl5")
+        Me.BLayoutControl5.Name = "BLayoutControl5"
+        Me.BLayoutControl5.OptionsFocus.AllowFocusGroups = False
+        Me.BLayoutControl5.OptionsView.UseSkinIndents = False
+        Me.BLayoutControl5.Root = Me.LayoutControlGroup5
+        '
+        'BCalcEditPvnOdvodZamestnavatelZnizeny
+        '
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.EnterIndex = 0
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.EnterMoveNextControl = True
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.EnterStop = False
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.HodnotaAutomatickyPamatat = False
+        resources.ApplyResources(Me.BCalcEditPvnOdvodZamestnavatelZnizeny, "BCalcEditPvnOdvodZamestnavatelZnizeny")
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.MenuManager = Me.BarManagerEdit
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.Name = "BCalcEditPvnOdvodZamestnavatelZnizeny"
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.NemenitDisabledColor = False
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.NezobrazovatKalkulacku = True
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.NezobrazovatNulu = False
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("BCalcEditPvnOdvodZamestnavatelZnizeny.Properties.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.Properties.DisplayFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.Properties.EditFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.Properties.Mask.EditMask = resources.GetString("BCalcEditPvnOdvodZamestnavatelZnizeny.Properties.Mask.EditMask")
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.Properties.Precision = 2
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.StyleController = Me.BLayoutControl5
+        Me.BCalcEditPvnOdvodZamestnavatelZnizeny.ZobrazovatNulyZaDesCiarkou = False
+        '
+        'BCalcEditPvnOdvodZamestnanecZnizeny
+        '
+        Me.BCalcEditPvnOdvodZamestnanecZnizeny.EnterIndex = 0
+        Me.BCalcEditPvnOdvodZamestnanecZnizeny.EnterMoveNextControl = True
+        Me.BCalcEditPvnOdvodZamestnanecZnizeny.EnterStop = False
+        Me.BCalcEditPvnOdvodZamestnanecZnizeny.HodnotaAutomatickyPamatat = False
+        resources.ApplyResources(Me.BCalcEditPvnOdvodZamestnanecZnizeny, "BCalcEditPvnOdvodZamestnanecZnizeny")
+        Me.BCalcEditPvnOdvodZamestnanecZnizeny.MenuManager = Me.BarManagerEdit
+        Me.BCalcEditPvnOdvodZamestnanecZnizeny.Name = "BCalcEditPvnOdvodZamestnanecZnizeny"
+        Me.BCalcEditPvnOdvodZamestnanecZnizeny.NemenitDisabledColor = False
+        Me.BCalcEditPvnOdvodZamestnanecZnizeny.NezobrazovatKalkulacku = True
+        Me.BCalcEditPvnOdvodZamestnanecZnizeny.NezobrazovatNulu = False
+        Me.BCalcEditPvnOdvodZamestnanecZnizeny.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("BCalcEditPvnOdvodZamestnanecZnizeny.Properties.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.BCalcEditPvnOdvodZamestnanecZnizeny.Properties.DisplayFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditPvnOdvodZamestnanecZnizeny.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.BCalcEditPvnOdvodZamestnanecZnizeny.Properties.EditFormat.FormatString = "###,###,###.##"
+        Me.BCalcEditPvnOdvodZamestnanecZnizeny.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+    End Sub
+
+End Class
+End Namespace

@@ -1,0 +1,74 @@
+Namespace EcoSun.Win.Pam
+Partial Class EditVykazSP
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents Root As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BTextEditVZ_ZtelUP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditVZ_ZtelPvN As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditVZ_ZtelGP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditVZ_ZtelRFS As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditVZ_ZtelIP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditVZ_ZtelSP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditVZ_ZtelNP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditTypZamestnanca As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPocDniPargraf26 As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPocDniStrajk As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPocKalDni As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditRodneCislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLCRodneCislo As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLCPocKalDni As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLCPocDniStrajk As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents PocDniPar26 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLCTypZamestnanca As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLCVZztel_NP As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem4 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem5 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem6 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLCVZztel_SP As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLCVZztel_IP As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLCVZztel_RFS As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLCVZztel_GP As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLCVZztel_PvN As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLCVZztel_UP As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditVZ_ZnecPvN As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditVZ_ZnecIP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditVZ_ZnecSP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditVZ_ZnecNP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents EmptySpaceItem8 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLCVZznec_NP As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLCVZznec_SP As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLCVZznec_IP As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLCVZznec_PvN As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditTrva As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BDateEditVylucDobaDO As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditVylucDobaOD As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BTextEditPoistneZtelNP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPoistneZtelSP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPoistneZtelIP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPoistneZtelRFS As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPoistneZtelGP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPoistneZtelPvN As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPoistneZtelUP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPoistneZnecNP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPoistneZnecSP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPoistneZnecIP As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPoistneZnecPvN As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLCPoistneZtel_NP As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLCPoistneZtel_SP As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLCPoistneZtel_IP As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLCPoistneZtel_RFS As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLCPoistneZtel_GP As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLCPoistneZtel_PvN As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLCPoistneZtel_UP As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem10 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLCPoistneZnec_NP As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLCPoistneZnec_SP As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLCPoistneZnec_IP As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLCPoistneZnec_PvN As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem11 As DevExpress.XtraLayout.EmptySpaceItem
+End Class
+End Namespace

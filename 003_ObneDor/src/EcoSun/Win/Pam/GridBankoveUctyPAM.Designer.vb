@@ -1,0 +1,115 @@
+Namespace EcoSun.Win.Pam
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class GridBankoveUctyPAM
+    Inherits ObneDor.Fw.Win.bXtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
+        Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
+        Me.UPanelGridBankoveUcty = New ObneDor.Fw.Win.uPanelGrid()
+        Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
+        CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BLayoutControl1.SuspendLayout()
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BLayoutControl1
+        '
+        Me.BLayoutControl1.Controls.Add(Me.UPanelGridBankoveUcty)
+        Me.BLayoutControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.BLayoutControl1.Location = New System.Drawing.Point(0, 0)
+        Me.BLayoutControl1.Name = "BLayoutControl1"
+        Me.BLayoutControl1.OptionsFocus.AllowFocusGroups = False
+        Me.BLayoutControl1.OptionsView.UseSkinIndents = False
+        Me.BLayoutControl1.Root = Me.LayoutControlGroup1
+        Me.BLayoutControl1.Size = New System.Drawing.Size(784, 561)
+        Me.BLayoutControl1.TabIndex = 0
+        Me.BLayoutControl1.Text = "BLayoutControl1"
+        '
+        'LayoutControlGroup1
+        '
+        Me.LayoutControlGroup1.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+        Me.LayoutControlGroup1.GroupBordersVisible = False
+        Me.LayoutControlGroup1.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
+        Me.LayoutControlGroup1.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlGroup1.Name = "LayoutControlGroup1"
+        Me.LayoutControlGroup1.OptionsItemText.TextToControlDistance = 5
+        Me.LayoutControlGroup1.Size = New System.Drawing.Size(784, 561)
+        Me.LayoutControlGroup1.TextVisible = False
+        '
+        'UPanelGridBankoveUcty
+        '
+        Me.UPanelGridBankoveUcty.AktivnyRowGriduOID = New System.Guid("00000000-0000-0000-0000-000000000000")
+        Me.UPanelGridBankoveUcty.DataSource = Nothing
+        Me.UPanelGridBankoveUcty.DC_Postfix = ""
+        Me.UPanelGridBankoveUcty.filteringUIContext = Nothing
+        Me.UPanelGridBankoveUcty.FormatColumnsDict = Nothing
+        Me.UPanelGridBankoveUcty.GridID = Nothing
+        Me.UPanelGridBankoveUcty.IsLinqDatasource = False
+        Me.UPanelGridBankoveUcty.LinqIFSource = Nothing
+        Me.UPanelGridBankoveUcty.Location = New System.Drawing.Point(5, 5)
+        Me.UPanelGridBankoveUcty.MaSumary = False
+        Me.UPanelGridBankoveUcty.Name = "UPanelGridBankoveUcty"
+        Me.UPanelGridBankoveUcty.NazovPracovnehoPrvku = Nothing
+        Me.UPanelGridBankoveUcty.NechcemNacitavatPohlady = False
+        Me.UPanelGridBankoveUcty.NechcemSpravuFiltrov = False
+        Me.UPanelGridBankoveUcty.NotSaveRestore = False
+        Me.UPanelGridBankoveUcty.oAplikaciaData = Nothing
+        Me.UPanelGridBankoveUcty.oAplikaciaWin = Nothing
+        Me.UPanelGridBankoveUcty.PivotForm = Nothing
+        Me.UPanelGridBankoveUcty.PovolDragDropNaPaneli = False
+        Me.UPanelGridBankoveUcty.PriamaTlac = False
+        Me.UPanelGridBankoveUcty.RiadkovaEditacia = False
+        Me.UPanelGridBankoveUcty.RokVisible = False
+        Me.UPanelGridBankoveUcty.SchovavatTooBar = False
+        Me.UPanelGridBankoveUcty.SchovavatZalozku = False
+        Me.UPanelGridBankoveUcty.Size = New System.Drawing.Size(774, 551)
+        Me.UPanelGridBankoveUcty.TabIndex = 4
+        Me.UPanelGridBankoveUcty.Uow = Nothing
+        '
+        'LayoutControlItem1
+        '
+        Me.LayoutControlItem1.Control = Me.UPanelGridBankoveUcty
+        Me.LayoutControlItem1.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem1.Name = "LayoutControlItem1"
+        Me.LayoutControlItem1.Size = New System.Drawing.Size(784, 561)
+        Me.LayoutControlItem1.TextSize = New System.Drawing.Size(0, 0)
+        Me.LayoutControlItem1.TextVisible = False
+        '
+        'GridBankoveUctyPAM
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.ClientSize = New System.Drawing.Size(784, 561)
+        Me.Controls.Add(Me.BLayoutControl1)
+        Me.Name = "GridBankoveUctyPAM"
+        Me.Text = "Bankové účty PAM"
+        CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.BLayoutControl1.ResumeLayout(False)
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents UPanelGridBankoveUcty As ObneDor.Fw.Win.uPanelGrid
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+End Class
+End Namespace

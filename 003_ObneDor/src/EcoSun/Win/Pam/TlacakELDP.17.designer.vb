@@ -1,0 +1,77 @@
+Namespace EcoSun.Win.Pam
+Partial Class TlacakELDP
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
+
+    Friend WithEvents SimpleLabelItem1 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BCheckEditMincFPsVyplNaUcet As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents lciMincovkaFinPrispevkuHotovost As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents medzeraObdobieODDO As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem17 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents medzeraObdobieODDO2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BImageComboBoxEditMesDO As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BImageComboBoxEditMesOD As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents lciObdobieOD As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents lciObdobieDO As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem18 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem19 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents esiZaCeluOraganizaciu As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BTextEditObdobieB1a As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents lcgPrehl2019_1a_Mesiac As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents B1a_2019 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents lcgPrehl2019_1a_Ciastka As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents B8_2019PostupPar40 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents lcgPrehl2019_8b_par40 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents B1aObdobieHist As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents B1aHist As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents lcgPrehl2019_1a_Mesiac1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents lcgPrehl2019_1a_Ciastka1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents B8HistPostupPar401 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents lcgPrehl2019_8b_par1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents textPotvrdenia As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents EmptySpaceItem31 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents esiDanPoPolozkach As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents esiPoslednych12Mes As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents esiExportXLS As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem32 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem27 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents esiTlacMzdovychPoloziek As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents esiZaSkupinyHS As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents esiPoZamestnancoch As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents esiCenaPracePodlaDruhu As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents esiPoStrediskach As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents esiZaslatElektronicky As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem33 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem34 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem35 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents esiTlacSVyplNaUcet As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents esiMincovkaSciastkami As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents D01 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents lcgPotvrdenieOTrvaniPP As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents D16 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents D15 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents D14 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents D08 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents D05 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents D04 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents D06 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents D02 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents D13 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents D11 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents D09 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents D03 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents D07 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents D12 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents D10 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BLayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
+End Class
+End Namespace

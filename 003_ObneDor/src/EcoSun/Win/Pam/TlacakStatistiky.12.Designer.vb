@@ -1,0 +1,77 @@
+Namespace EcoSun.Win.Pam
+Partial Class TlacakStatistiky
+    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+
+    Friend WithEvents BSimpleButtonNapocitaj As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEnumGridLookUpEditTypStatistiky As ObneDor.Fw.Win.bEnumGridLookUpEdit
+    Friend WithEvents BEnumGridLookUpEdit1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LCTypStatistiky As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditMzdy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPocetHodin As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPriemernyPocet As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LCPriemernyPocet As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCPocetHodin As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCMzdy As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCGroupModul491 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLabel3 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents LCGroupPraca2_04 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLabel6 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel5 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel4 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents LayoutControlItem14 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem16 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditTab5_3 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem17 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem10 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLabel9 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel8 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel7 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents LayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem18 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem19 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditTab5_5 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_4 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem20 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem21 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditTab5_20 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_19 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_18 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_17 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_16 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_15 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_14 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_13 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_12 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_10 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_9 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_8 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_7 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditTab5_6 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BLabel25 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel24 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel23 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel22 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel21 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel20 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel19 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel18 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel17 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel16 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel15 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel14 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel13 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel12 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel11 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel10 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents LayoutControlItem22 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem23 As ObneDor.Fw.Win.bLayoutControlItem
+End Class
+End Namespace

@@ -1,0 +1,77 @@
+Namespace EcoSun.Win.Pam
+Partial Class TlacakStatistiky
+    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+
+    Friend WithEvents BLabel44 As Fw.Win.bLabel
+    Friend WithEvents BLabel43 As Fw.Win.bLabel
+    Friend WithEvents BLabel42 As Fw.Win.bLabel
+    Friend WithEvents BLabel41 As Fw.Win.bLabel
+    Friend WithEvents BLabel40 As Fw.Win.bLabel
+    Friend WithEvents BLabel39 As Fw.Win.bLabel
+    Friend WithEvents BLabel38 As Fw.Win.bLabel
+    Friend WithEvents BLabel37 As Fw.Win.bLabel
+    Friend WithEvents BLabel36 As Fw.Win.bLabel
+    Friend WithEvents BLabel35 As Fw.Win.bLabel
+    Friend WithEvents BLabel34 As Fw.Win.bLabel
+    Friend WithEvents BLabel33 As Fw.Win.bLabel
+    Friend WithEvents BLabel32 As Fw.Win.bLabel
+    Friend WithEvents BLabel31 As Fw.Win.bLabel
+    Friend WithEvents BLabel30 As Fw.Win.bLabel
+    Friend WithEvents BLabel29 As Fw.Win.bLabel
+    Friend WithEvents BLabel28 As Fw.Win.bLabel
+    Friend WithEvents BLabel27 As Fw.Win.bLabel
+    Friend WithEvents BCalcEditRiadok03 As Fw.Win.bCalcEdit
+    Friend WithEvents BLabel26 As Fw.Win.bLabel
+    Friend WithEvents BCalcEditRiadok02 As Fw.Win.bCalcEdit
+    Friend WithEvents BLabel2 As Fw.Win.bLabel
+    Friend WithEvents BLayoutControlItem3 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem4 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem5 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem6 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem7 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem8 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem9 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem10 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem11 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem12 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem13 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem14 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem15 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem16 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem17 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem18 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem19 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem20 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem21 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem22 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem23 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem24 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem25 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem26 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem27 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem28 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem29 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem30 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem31 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem32 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem33 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem34 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem35 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem36 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem37 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem38 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem39 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem40 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem41 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem42 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem43 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem44 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem45 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem46 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem47 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem48 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem49 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem50 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem51 As Fw.Win.bLayoutControlItem
+End Class
+End Namespace

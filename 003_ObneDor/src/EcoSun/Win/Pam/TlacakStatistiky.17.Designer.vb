@@ -1,0 +1,77 @@
+Namespace EcoSun.Win.Pam
+Partial Class TlacakStatistiky
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
+
+    Friend WithEvents BLayoutControlItem52 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem53 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem54 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem55 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem56 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem57 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem58 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem59 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem60 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem61 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem62 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem63 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem64 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem65 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem66 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem67 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem68 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem69 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem70 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem71 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem72 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem73 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem74 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem75 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem76 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem77 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem78 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem79 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem80 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem81 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem82 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem83 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem84 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem85 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem86 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem87 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem88 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem89 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem90 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem91 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem92 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem93 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem94 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem95 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem96 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem97 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem98 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem99 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem100 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem101 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem102 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem103 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem104 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem105 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem106 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem107 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem108 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem109 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem110 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem111 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem112 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem113 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem114 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem115 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem116 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem117 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem118 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem119 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem120 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem121 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem122 As ObneDor.Fw.Win.bLayoutControlItem
+End Class
+End Namespace

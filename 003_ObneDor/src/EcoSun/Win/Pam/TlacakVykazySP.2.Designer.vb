@@ -1,0 +1,73 @@
+Namespace EcoSun.Win.Pam
+Partial Class TlacakVykazySP
+    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+
+    Friend WithEvents BCalcEditMesiac As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem7 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem1 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditRok As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem3 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem2 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BSimpleButtonPrilohy As Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem5 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEnumGridLookUpEditTriedenie As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItemTriedenie As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem3 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem4 As Fw.Win.bLayoutControlItem
+    Public WithEvents ComboBoxCharakterDavky As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BSimpleButtonZoznamSP As Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem6 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLabel1 As Fw.Win.bLabel
+    Friend WithEvents LayoutControlItem10 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLabel5 As Fw.Win.bLabel
+    Friend WithEvents BLabel4 As Fw.Win.bLabel
+    Friend WithEvents BLabel3 As Fw.Win.bLabel
+    Friend WithEvents BCalcEditRFSZamestnavatel As Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditGPZamestnavatel As Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditUPZamestnavatel As Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPvNZamestnanec As Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditIPZamestnanec As Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditSPZamestnanec As Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditNPZamestnavatel As Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditNPZamestnanec As Fw.Win.bCalcEdit
+    Friend WithEvents BLabel2 As Fw.Win.bLabel
+    Friend WithEvents EmptySpaceItem5 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem8 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem9 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem11 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem12 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem13 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem14 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem15 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem16 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem17 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem18 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem19 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem20 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditSPZamestnavatel As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem21 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditIPZamestnavatel As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem22 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditPvNZamestnavatel As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem23 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditPoistneSpolu As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem24 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BRadioGroupIdentifikator As Fw.Win.bRadioGroup
+    Friend WithEvents LayoutControlItem25 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLabel10 As Fw.Win.bLabel
+    Friend WithEvents BLabel9 As Fw.Win.bLabel
+    Friend WithEvents BLabel8 As Fw.Win.bLabel
+    Friend WithEvents BLabel7 As Fw.Win.bLabel
+    Friend WithEvents BLabel6 As Fw.Win.bLabel
+    Friend WithEvents LayoutControlItem26 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem27 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem28 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem29 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem30 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BRadioGroupZamnecZamtel As Fw.Win.bRadioGroup
+    Friend WithEvents LClGroupPoistne As Fw.Win.bLayoutControlGroup
+    Friend WithEvents LCGroupCharakter As Fw.Win.bLayoutControlGroup
+    Friend WithEvents LCItemZoznamPoistne As Fw.Win.bLayoutControlItem
+End Class
+End Namespace

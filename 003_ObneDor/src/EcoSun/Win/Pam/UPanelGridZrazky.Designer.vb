@@ -1,0 +1,86 @@
+Namespace EcoSun.Win.Pam
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class uPanelGridZrazky
+    Inherits ObneDor.Fw.Win.uPanelGrid
+
+    'Komponenta prepisuje metodu Dispose formulara, aby vycistila zoznam komponent.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Nevyhnutne pre Navrhar komponent
+    Private components As System.ComponentModel.IContainer
+
+    'Poznamka: nasledujuca procedura je nevyhnutna pre Navrhar komponent
+    'Je mozne ju upravit pomocou Navrhara komponent.
+    'Nepravte ju, pretoze pomocou editora kodu to nebude mozne.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(uPanelGridZrazky))
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Bar1
+        '
+        Me.BarHlavny.OptionsBar.AllowQuickCustomization = False
+        Me.BarHlavny.OptionsBar.DisableClose = True
+        Me.BarHlavny.OptionsBar.DisableCustomization = True
+        Me.BarHlavny.OptionsBar.DrawDragBorder = False
+        Me.BarHlavny.OptionsBar.UseWholeRow = True
+        '
+        'BarStatic
+        '
+        Me.BarStatic.OptionsBar.AllowQuickCustomization = False
+        Me.BarStatic.OptionsBar.DrawDragBorder = False
+        Me.BarStatic.OptionsBar.UseWholeRow = True
+        '
+        'GridControl
+        '
+        Me.GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip = CType(resources.GetObject("GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip"), DevExpress.Utils.DefaultBoolean)
+        Me.GridControl.EmbeddedNavigator.Anchor = CType(resources.GetObject("GridControl.EmbeddedNavigator.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.GridControl.EmbeddedNavigator.BackgroundImageLayout = CType(resources.GetObject("GridControl.EmbeddedNavigator.BackgroundImageLayout"), System.Windows.Forms.ImageLayout)
+        Me.GridControl.EmbeddedNavigator.ImeMode = CType(resources.GetObject("GridControl.EmbeddedNavigator.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.GridControl.EmbeddedNavigator.TextLocation = CType(resources.GetObject("GridControl.EmbeddedNavigator.TextLocation"), DevExpress.XtraEditors.NavigatorButtonsTextLocation)
+        Me.GridControl.EmbeddedNavigator.ToolTipIconType = CType(resources.GetObject("GridControl.EmbeddedNavigator.ToolTipIconType"), DevExpress.Utils.ToolTipIconType)
+        resources.ApplyResources(Me.GridControl, "GridControl")
+        '
+        'GridView
+        '
+        Me.GridView.OptionsHint.ShowCellHints = False
+        Me.GridView.OptionsHint.ShowFooterHints = False
+        Me.GridView.OptionsView.ShowGroupPanel = False
+        '
+        'BarButtonItemVymaz
+        '
+        Me.BarButtonItemVymaz.Enabled = False
+        '
+        'BarButtonItemOprava
+        '
+        Me.BarButtonItemOprava.Enabled = False
+        '
+        'uPanelGridZrazky
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.Name = "uPanelGridZrazky"
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+End Class
+End Namespace

@@ -1,0 +1,18 @@
+Option Strict On
+Option Explicit On
+
+Imports System.Xml.Serialization
+
+Namespace EcoSun.Win.Pam
+<System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://schemas.gov.sk/form/00681156.informacna_karta_vznik_pp_obcan_SPTK.sk.zam/1.14")>
+Public Class eform_Ziadatel_PersonData_PhysicalPerson_Citizenship
+
+    ''' <summary>
+    ''' Citizenship shares Codelist_type_3 with eform_Ziadatel_StatPasu, so a change to that type
+    ''' alters both elements.
+    ''' </summary>
+    <System.Xml.Serialization.XmlElementAttribute("Codelist")>
+    Public Property Codelist() As Codelist_type_3
+
+End Class
+End Namespace

@@ -1,0 +1,74 @@
+Namespace EcoSun.Win.Pam
+Partial Class subFormSocPoistovnaOdvody
+    Inherits ObneDor.Fw.Win.bPanelData
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents XtraTabControl1 As ObneDor.Fw.Win.bXtraTabControl
+    Friend WithEvents BLayoutControl2 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents BCalcEditNpOdvodZamestnavatelZnizeny As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditNpOdvodZamestnanecZnizeny As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditNpOdvodZamestnavatel As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditNpOdvodZamestnanec As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditNpMaximalnyVZ As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditNpMinimalnyVZ As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlGroup2 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroup9 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem31 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem33 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem35 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem37 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControl3 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents BCalcEditSpOdvodZamestnavatelZnizeny As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditSpOdvodZamestnanecZnizeny As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditSpOdvodZamestnavatel As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditSpOdvodZamestnanec As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditSpMaximalnyVZ As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditSpMinimalnyVZ As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem9 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroup10 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem39 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem41 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem43 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem45 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControl4 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents BCalcEditIpOdvodZamestnavatelZnizeny As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditIpOdvodZamestnanecZnizeny As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditIpOdvodZamestnavatel As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditIpOdvodZamestnanec As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditIpMaximalnyVZ As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditIpMinimalnyVZ As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlGroup4 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroup11 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem47 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem49 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem51 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem53 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControl5 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents BCalcEditPvnOdvodZamestnavatelZnizeny As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPvnOdvodZamestnanecZnizeny As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPvnOdvodZamestnavatel As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPvnOdvodZamestnanec As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPvnMaximalnyVZ As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPvnMinimalnyVZ As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlGroup5 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem17 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroup12 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem55 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem57 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem59 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem61 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControl6 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents BCalcEditGpOdvodZamestnavatelZnizeny As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditGpOdvodZamestnavatel As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditGpMaximalnyVZ As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditGpMinimalnyVZ As ObneDor.Fw.Win.bCalcEdit
+End Class
+End Namespace

@@ -1,0 +1,76 @@
+Namespace SelneRix.Win.Pam
+Partial Class EditRZDPrijmy2023
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents BCalcEditRekreacia As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPlnenieNaUbyt As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPrijemDo500o As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPrijemDo500n As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEdit14Plat As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEdit13Plat As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTextEditMesiaceZuctovania As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCheckEditVlastnaFirma As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCalcEditPocetDeti As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditDanovyBonus As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPrispevkyDDS As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditSumaNCZD As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditUhrnPreddavkov As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BLabel2 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BCalcEditCiastkovyZD As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPoistneZahranicie As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPoistneZdravotne As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPoistneSocialne As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPrijem2000 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPoistne As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BLabel1 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BCalcEditPrijem200 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPrijemProdukt As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPrijemZahranicie As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPrijemDohody As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTextEditZamestnavatel As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCalcEditPrijem As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTextEditRok As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCalcEditRekreaciaMR As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BLayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LCRok As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCPrijem01 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCZamestnavatel As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCPrijemDohody As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCPrijemZahranicie As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCPRijemProdukt As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCPoistne As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCSocialne As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCZdravotne As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCPoistneZahr As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCCiastkovyZaklad As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCUhrnPreddavkov As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCNCZD As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCPrispevkyDDS As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCDanovyBonus As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCPocetDeti As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem8 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents LCPrijemDO200 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LCPrijemDo2000 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BCalcEditSportovaCinnost As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLabel22 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel21 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel20 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel19 As ObneDor.Fw.Win.bLabel
+End Class
+End Namespace

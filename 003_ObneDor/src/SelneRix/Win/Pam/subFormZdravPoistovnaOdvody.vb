@@ -1,0 +1,7 @@
+Namespace SelneRix.Win.Pam
+''' <summary>
+''' All controls and layout live in the designer-generated partial class.
+''' </summary>
+Public Class subFormZdravPoistovnaOdvody
+End Class
+End Namespace

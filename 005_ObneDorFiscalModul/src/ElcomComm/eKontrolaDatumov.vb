@@ -1,0 +1,7 @@
+Namespace ElcomComm
+Public Enum eKontrolaDatumov As Integer
+   Ostatne
+   JePotrebnaDU
+   JePosunutyDatum
+End Enum
+End Namespace

@@ -1,0 +1,73 @@
+Namespace EcoSun.Win.Pu
+Partial Class EditDanovePriznanieVykaz
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents BTextEditPopis As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditZamknuty As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents SimpleLabelItem1 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BTabbedGroup1 As ObneDor.Fw.Win.bTabbedGroup
+    Friend WithEvents Strana1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents XtraScrollableControl1 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents XtraScrollableControl2 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Strana2 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents Strana4 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents XtraScrollableControl3 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BLayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents BDateEditDatumDpOd As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCheckEditDruhDP1 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BTextEditB01DIC As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlGroup2 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlGroup4 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlGroup5 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlGroup6 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlGroup7 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlGroup8 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlGroup9 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlGroup10 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlGroup11 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlGroup12 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlGroup13 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlGroup14 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents XtraScrollableControl4 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents BLayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents XtraScrollableControl5 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BLayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents XtraScrollableControl6 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BLayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents XtraScrollableControl7 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BLayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents XtraScrollableControl9 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents XtraScrollableControl8 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BLayoutControlItem9 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents XtraScrollableControl10 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BLayoutControlItem10 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents XtraScrollableControl11 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BLayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents XtraScrollableControl13 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents XtraScrollableControl12 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BLayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents XtraScrollableControl14 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BLayoutControlItem14 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents XtraScrollableControl15 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BLayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents XtraScrollableControl16 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BLayoutControlItem16 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+End Class
+End Namespace

@@ -1,0 +1,79 @@
+Namespace EcoSun.Win.Pu
+Partial Class EditDanovePriznanieVykaz
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BCs10par17Fr17s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr16s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr16s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr15s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr15s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr14s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr14s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr13 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr12 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr10 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr09 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr08 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr07 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr23 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr22 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr21 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr20 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11par17Fr24 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11par17Fr31 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11par17Fr30 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11par17Fr29 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11par17Fr28 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11par17Fr27 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11par17Fr26 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11par17Fr25 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11podielyR05s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11podielyR04s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11podielyR04s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11podielyR03 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11podielyR02 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11podielyR01 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11podielyR09 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11podielyR08 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11podielyR07 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11podielyR06s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11podielyR06s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs11podielyR05s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BChs12c4suhlas As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BChs12c4par50 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs12prijimatel1suma As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs12c4r5 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs12c4r4 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs12c4r3 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs12c4r2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs12c4r1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTs12prijimatelUlica As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12prijimatelMeno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12prijimatelPravna As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12prijimatelICO As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12Zaznamy As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12prijimatelObec As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12prijimatelPSC As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12prijimatelCislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs13priezvisko As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs13email As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs13telefon As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs13stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs13obec As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs13psc As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs13cislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs13ulica As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs13postavenie As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs13titulZa As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs13titul As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs13meno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCs13pocetPriloh As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BDs13datumVyhlasenia As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs13splatka1datum As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs13datumstatutar As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs13datumPodpis As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCs13splatka5suma As ObneDor.Fw.Win.bCalcEdit
+
+End Class
+End Namespace

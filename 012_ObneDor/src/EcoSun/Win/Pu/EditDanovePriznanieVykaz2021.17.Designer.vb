@@ -1,0 +1,76 @@
+Namespace EcoSun.Win.Pu
+Partial Class EditDanovePriznanieVykaz2021
+    Inherits Fw.Win._frmEditDetail
+
+    Friend WithEvents BCs08tabHr02vydavky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabHr02prijmy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabHr01 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabHr11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabHr10vydavky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabHr10prijmy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabHr09vydavky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabHr09prijmy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabHr08vydavky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabHr08prijmy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr02naklady As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr02vynosy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr01naklady As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr01vynosy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr03naklady As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr03vynosy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr04obstaranie As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr04vynosy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabJr2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabJr1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr07obstaranie As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr07vynosy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr06obstaranie As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr06vynosy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr05obstaranie As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr05vynosy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BDs09tabKr01s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs09tabKr01s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCs09tabKr01s05 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr01s04 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr01s03 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr01s02 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr03s05 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr03s04 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr03s03 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr03s02 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BDs09tabKr03s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs09tabKr03s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCs09tabKr02s05 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr02s04 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr02s03 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr02s02 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BDs09tabKr02s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs09tabKr02s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCs09tabKr05s05 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr05s04 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr04s05 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr04s04 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr04s03 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr04s02 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BDs09tabKr04s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs09tabKr04s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCs10par17Fr01s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr01s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr06s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr06s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr05s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr05s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr04s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr04s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr03s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr03s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr02s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17fr02s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr19s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr19s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr18s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr18s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr17s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr17s1 As ObneDor.Fw.Win.bCalcEdit
+End Class
+End Namespace

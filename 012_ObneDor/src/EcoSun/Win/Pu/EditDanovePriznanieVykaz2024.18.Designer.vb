@@ -1,0 +1,77 @@
+Namespace EcoSun.Win.Pu
+Partial Public Class EditDanovePriznanieVykaz2024
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BCs07tabDr9s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs07tabDr9s1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTs08dic As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09dic As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs10dic As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs11dic As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16dic As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs15dic As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs14dic As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs13dic As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12dic As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCs08tabG1r1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabFr3 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabFr2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabFr1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabG3r4 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabG3r3 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabG3r2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabG3r1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabG2r3 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabG2r2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabG2r1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabG1r3 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabG1r2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabHr11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabHr10vydavky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabHr10prijmy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabHr09vydavky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabHr09prijmy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabHr08vydavky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabHr08prijmy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr02naklady As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr02vynosy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr01naklady As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr01vynosy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr03naklady As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr03vynosy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr04obstaranie As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr04vynosy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabJr2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabJr1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr07obstaranie As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr07vynosy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr06obstaranie As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr06vynosy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr05obstaranie As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr05vynosy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BDs09tabKr01s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs09tabKr01s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCs09tabKr01s05 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr01s04 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr01s03 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr01s02 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr03s05 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr03s04 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr03s03 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr03s02 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BDs09tabKr03s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs09tabKr03s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCs09tabKr02s05 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr02s04 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr02s03 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr02s02 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BDs09tabKr02s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs09tabKr02s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCs09tabKr05s05 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr05s04 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr04s05 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr04s04 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr04s03 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabKr04s02 As ObneDor.Fw.Win.bCalcEdit
+End Class
+End Namespace

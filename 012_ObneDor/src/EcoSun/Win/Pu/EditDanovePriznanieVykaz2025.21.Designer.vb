@@ -1,0 +1,75 @@
+Namespace EcoSun.Win.Pu
+Partial Class EditDanovePriznanieVykaz2025
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BarButtonItemNapocetzHK As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTs15cieleProjektu As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BarButtonItemNapocetVlOrg As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ButtonEditCestaNaUlozenieXML As ObneDor.Fw.Win.bButtonEditPriecinok
+    Friend WithEvents BLayoutControlItem17 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTs03r610text As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlGroup15 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents XtraScrollableControl17 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BCs16prijimatel1suma As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs16prijimatel1poradie As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents PictureBox17 As System.Windows.Forms.PictureBox
+    Friend WithEvents BLayoutControlItem18 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTs16prijimatel1obec As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel1psc As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel1cislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel1ulica As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel1meno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel1forma As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel1ico As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel2obec As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel2psc As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel2cislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel2ulica As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel2meno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel2forma As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel2ico As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCs16prijimatel2suma As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs16prijimatel2poradie As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTs16prijimatel3meno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel3cislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel3ulica As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel3obec As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel3psc As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel3forma As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs16prijimatel3ico As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCs16prijimatel3suma As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs16prijimatel3poradie As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTs17dic As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BDs16datumr01s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr01s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr02s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr02s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr10s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr10s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr09s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr09s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr08s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr08s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr07s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr07s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr06s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr06s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr05s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr05s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr04s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr04s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr03s01do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr03s01od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCs16r01s03 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs16r01s02 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs16r02s04 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs16r02s03 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs16r02s02 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs16r01s04 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs16r04s04 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs16r04s03 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs16r04s02 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs16r03s04 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs16r03s03 As ObneDor.Fw.Win.bCalcEdit
+End Class
+End Namespace

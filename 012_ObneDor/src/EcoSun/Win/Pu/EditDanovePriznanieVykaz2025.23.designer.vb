@@ -1,0 +1,77 @@
+Namespace EcoSun.Win.Pu
+Partial Class EditDanovePriznanieVykaz2025
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BCs08tabHr02vydavky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabHr02prijmy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs08tabHr01 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BLayoutControlGroup16 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents XtraScrollableControl101 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BCs10par17Fr231 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr221 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr211 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr201 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr19s21 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr19s11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr18s21 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr18s11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr17s21 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr17s11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr16s21 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr16s11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr15s21 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr15s11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr14s21 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr14s11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr131 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr121 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr111 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr101 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr091 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr081 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr071 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr06s21 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr06s11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr05s21 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr05s11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr04s21 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr04s11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr03s21 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr03s11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr02s21 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17fr02s11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr01s21 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10par17Fr01s11 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTs10dic1 As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents PictureBox101 As System.Windows.Forms.PictureBox
+    Friend WithEvents BLayoutControlGroup18 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlItem19 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BarButtonItemNapocetzHK1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemNapocetVlOrg1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BChs01_neplatitMinDan As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BChs01_zapocitanieMinDan As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BChs01_polMinDan As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs04r1000 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs04r920 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs04r910 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs04r900 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs04r840 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs04r830 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs04r820 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs04r810 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr1s5 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr1s4 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr1s3 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr4s5 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr3s5 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr2s5 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr4s4 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr3s4 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr2s4 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr4s3 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr3s3 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr2s3 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr4s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr3s2 As ObneDor.Fw.Win.bCalcEdit
+End Class
+End Namespace

@@ -1,0 +1,79 @@
+Namespace EcoSun.Win.Pu
+Partial Class EditDanovePriznanieVykaz2025
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BCs10kr2s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr1s2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BDs10kr4s1do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs10kr4s1od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs10kr3s1do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs10kr3s1od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs10kr2s1do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs10kr2s1od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs10kr1s1do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs10kr1s1od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCs10lr5 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10lr4 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10lr3 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10lr2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10lr1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr5s5 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs10kr5s4 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BChs01_polLicencieE As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs05tabAr14 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTs09tabJtin As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BDs09tabJdatumDo As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDs09tabJdatumOd As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCs09tabJr2 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabJr1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents XtraScrollableControl18 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents PictureBox18 As System.Windows.Forms.PictureBox
+    Friend WithEvents BLayoutControlGroup17 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlItem20 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents XtraScrollableControl19 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BLayoutControlGroup19 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlItem21 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents PictureBox19 As System.Windows.Forms.PictureBox
+    Friend WithEvents BCs03r503 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCr1192 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCr1191 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTs09tabIr10druh As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr09druh As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr08druh As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr07druh As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr06druh As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr05druh As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr04druh As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr03druh As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr02druh As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr01druh As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCs09tabIr10vplyv As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr09vplyv As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr08vplyv As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr07vplyv As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr06vplyv As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr05vplyv As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr04vplyv As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr03vplyv As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr02vplyv As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs09tabIr01vplyv As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTs09tabIr10Stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr09Stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr08Stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr07Stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr06Stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr05Stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr04Stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr03Stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr02Stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr01Stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr10nazov As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr09nazov As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr08nazov As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr07nazov As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr06nazov As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr05nazov As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs09tabIr04nazov As ObneDor.Fw.Win.bTextEdit
+
+End Class
+End Namespace

@@ -1,0 +1,76 @@
+Namespace EcoSun.Win.Pu
+Partial Class EditDanovePriznanieVykazJU
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BCs11r140 As Fw.Win.bCalcEdit
+    Friend WithEvents BChs12c4suhlas As Fw.Win.bCheckEdit
+    Friend WithEvents BCs12splnam3perc As Fw.Win.bCheckEdit
+    Friend WithEvents BCs12r151 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs12c4r5 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs12c4r3 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs12c4r2 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs12c4r1 As Fw.Win.bCalcEdit
+    Friend WithEvents BTs12prijimatelMeno As Fw.Win.bTextEdit
+    Friend WithEvents BTs12prijimatelICO As Fw.Win.bTextEdit
+    Friend WithEvents BTs12Zaznamy As Fw.Win.bTextEdit
+    Friend WithEvents BDs13datumDanovnik As Fw.Win.bDateEdit
+    Friend WithEvents BDs13datumPodpis As Fw.Win.bDateEdit
+    Friend WithEvents BCs13pocetPriloh As Fw.Win.bCalcEdit
+    Friend WithEvents BCs13rekreaciaSuma As Fw.Win.bCalcEdit
+    Friend WithEvents BChs13ziadamUcet As Fw.Win.bCheckEdit
+    Friend WithEvents BChs13ziadamPoukazkou As Fw.Win.bCheckEdit
+    Friend WithEvents BChs13ziadamPreplatok As Fw.Win.bCheckEdit
+    Friend WithEvents BChs13rekreacia As Fw.Win.bCheckEdit
+    Friend WithEvents BTs13iban As Fw.Win.bTextEdit
+    Friend WithEvents BCs14r08 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs14r07 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs14r09 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs16r02s04 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs16r02s02 As Fw.Win.bCalcEdit
+    Friend WithEvents BDs16datumr02s01do As Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumr02s01od As Fw.Win.bDateEdit
+    Friend WithEvents BCs16r03s04 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs16r03s02 As Fw.Win.bCalcEdit
+    Friend WithEvents BDs16datumR03s01do As Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumR03s01od As Fw.Win.bDateEdit
+    Friend WithEvents BCs16R04s04 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs16R04s02 As Fw.Win.bCalcEdit
+    Friend WithEvents BDs16datumR04s01do As Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumR04s01od As Fw.Win.bDateEdit
+    Friend WithEvents BCs16R12 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs16R11 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs16R10s04 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs16R06s04 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs16R05s04 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs16R05s02 As Fw.Win.bCalcEdit
+    Friend WithEvents BDs16datumR05s01do As Fw.Win.bDateEdit
+    Friend WithEvents BDs16datumR05s01od As Fw.Win.bDateEdit
+    Friend WithEvents BCs17r01vynos As Fw.Win.bCalcEdit
+    Friend WithEvents BChs01_prepojenie As Fw.Win.bCheckEdit
+    Friend WithEvents BCs05r055 As Fw.Win.bCalcEdit
+    Friend WithEvents BarButtonItemNapocetzHK As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemNapocetVlOrg As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ButtonEditCestaNaUlozenieXML As Fw.Win.bButtonEditPriecinok
+    Friend WithEvents BLayoutControlItem17 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BTs01r06TitulZa As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r06TitulPred As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r05Meno As Fw.Win.bTextEdit
+    Friend WithEvents BChs01_nerezident As Fw.Win.bCheckEdit
+    Friend WithEvents BDateEditS01r02datumNarodenia As Fw.Win.bDateEdit
+    Friend WithEvents BTs01r16psc As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r17obec As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r20titulZa As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r20titulPred As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r19meno As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r26stat As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r22ulica As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r21rodneCislo As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r27telefon As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r21rodneCisloZa As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r28email As Fw.Win.bTextEdit
+    Friend WithEvents BCs02r30sumaDochodku As Fw.Win.bCalcEdit
+    Friend WithEvents BTs02r31manzelRCza As Fw.Win.bTextEdit
+    Friend WithEvents BTs02r31manzelRC As Fw.Win.bTextEdit
+    Friend WithEvents BTs02r31manzelMeno As Fw.Win.bTextEdit
+End Class
+End Namespace

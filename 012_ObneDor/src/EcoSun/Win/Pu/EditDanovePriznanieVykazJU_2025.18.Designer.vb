@@ -1,0 +1,76 @@
+Namespace EcoSun.Win.Pu
+Partial Class EditDanovePriznanieVykazJU_2025
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox13 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox14 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox15 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox16 As System.Windows.Forms.PictureBox
+    Friend WithEvents BDateEditDatumPriznaniaDodat As Fw.Win.bDateEdit
+    Friend WithEvents BTextEditRokPriznania As Fw.Win.bTextEdit
+    Friend WithEvents BCheckEditDruhDPdod As Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditDruhDPopr As Fw.Win.bCheckEdit
+    Friend WithEvents BTextEditS01R03SkNaceStr As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r11stat As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r10obecDanovnika As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r07ulica As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r04priezvisko As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r15supisneCislo As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r14ulica As Fw.Win.bTextEdit
+    Friend WithEvents BTs01R09psc As Fw.Win.bTextEdit
+    Friend WithEvents BTs01R08supisneCislo As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r03HlavnaCinnost As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r24psc As Fw.Win.bTextEdit
+    Friend WithEvents BTs01R23supisneCislo As Fw.Win.bTextEdit
+    Friend WithEvents BTs01R25obec As Fw.Win.bTextEdit
+    Friend WithEvents BTs01r18priezvisko As Fw.Win.bTextEdit
+    Friend WithEvents BTs02dic As Fw.Win.bTextEdit
+    Friend WithEvents BCs02r32manzelMesiace As Fw.Win.bCalcEdit
+    Friend WithEvents BCs02r32manzelPrijmy As Fw.Win.bCalcEdit
+    Friend WithEvents BCs02r34azakladDane As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03r36a As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03r36 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03r35zaplateneUroky As Fw.Win.bCalcEdit
+    Friend WithEvents BTs03dic As Fw.Win.bTextEdit
+    Friend WithEvents BCs03tab1r04prijmy As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r03prijmy As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r02prijmy As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r01prijmy As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r01vydavky As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03r38 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03r37 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r06prijmy As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r05prijmy As Fw.Win.bCalcEdit
+    Friend WithEvents BTs04DIC As Fw.Win.bTextEdit
+    Friend WithEvents BCs04tab1ar05zaciatok As Fw.Win.bCalcEdit
+    Friend WithEvents BCs04tab1ar05koniec As Fw.Win.bCalcEdit
+    Friend WithEvents BCs04tab1ar04zaciatok As Fw.Win.bCalcEdit
+    Friend WithEvents BCs04tab1ar04koniec As Fw.Win.bCalcEdit
+    Friend WithEvents BCs04tab1ar03zaciatok As Fw.Win.bCalcEdit
+    Friend WithEvents BCs04tab1ar03koniec As Fw.Win.bCalcEdit
+    Friend WithEvents BCs04tab1ar02zaciatok As Fw.Win.bCalcEdit
+    Friend WithEvents BCs04poistne As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r13vydavky As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r12vydavky As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r11vydavky As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r10vydavky As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r09vydavky As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r08vydavky As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r13prijmy As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r12prijmy As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r11prijmy As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r10prijmy As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r09prijmy As Fw.Win.bCalcEdit
+    Friend WithEvents BCs03tab1r08prijmy As Fw.Win.bCalcEdit
+    Friend WithEvents BTs05dic As Fw.Win.bTextEdit
+    Friend WithEvents BCs04tab1br02zaciatok As Fw.Win.bCalcEdit
+    Friend WithEvents BCs05r046 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs05r045 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs05r044 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs05r043 As Fw.Win.bCalcEdit
+    Friend WithEvents BCs05r042 As Fw.Win.bCalcEdit
+End Class
+End Namespace

@@ -1,0 +1,79 @@
+Imports ObneDor.Fw.Win
+Namespace EcoSun.Win.Pu
+Partial Class EditDanovePriznanieVykazJU_2025
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BTs02r33_1RcPred As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCs02r33_1r12 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_1r11 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_1r10 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_1r09 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_1r08 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_1r07 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_1r06 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_1r05 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_1r04 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_1r03 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_1r02 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_1R01 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_1rok As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BTs02r33_2meno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs02r33_2RcZa As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs02r33_2RcPred As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCs02r33_2r12 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_2r11 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_2r10 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_2r09 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_2r08 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_2r07 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_2r06 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_2r05 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_2r04 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_2r03 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_2r02 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_2R01 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_2rok As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_3rok As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BTs02r33_3meno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs02r33_3RcZa As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs02r33_3RcPred As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents BCs02r33_3r12 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_3r11 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_3r10 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_3r09 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_3r08 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_3r07 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_3r06 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_3r05 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_3r04 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_3r03 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_3r02 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_3r01 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_4rok As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BTs02r33_4meno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs02r33_4RcZa As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs02r33_4RcPred As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCs02r33_4r12 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_4r11 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_4r10 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_4r09 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_4r08 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_4r07 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_4r06 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_4r05 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_4r04 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_4r03 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_4r02 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_4R01 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r34Rok As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BTs02r34meno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs02r34RcZa As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs02r34RcPred As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCs02r33_uplatnujem As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r33_a As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r34r12 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r34r11 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCs02r34r10 As ObneDor.Fw.Win.bCheckEdit
+End Class
+End Namespace

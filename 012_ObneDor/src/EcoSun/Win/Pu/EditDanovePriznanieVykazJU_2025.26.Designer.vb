@@ -1,0 +1,76 @@
+Namespace EcoSun.Win.Pu
+Partial Class EditDanovePriznanieVykazJU_2025
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BTs12z3pismeno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12z3odstavec As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12z3paragraf As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCs12z3zToho As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs12z3vydavky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs12z3prijmy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTs12z3stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents SimpleLabelItem2 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BEmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents SimpleLabelItem3 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemDieta1 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemDieta2 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemDieta3 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemDieta4 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemDietaSpolu As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemZakladDanovnik As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemZakladDruhaOsoba As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemPocetDeti As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemPercentoZoZakladu As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BEmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents SimpleLabelItemPrepocitanyZaklad As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemZdenníka As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BEmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents SimpleLabelItemss014 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemss015 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemss016 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemss018 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemSS019 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemSS020 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemSS021 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemSs022 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemSS023 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemSSprijmy As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemSSvydavky As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BTs02r28email As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs02r27telefon As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BDs03r35datumZmluvaUver As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCS04tab1r07vydavky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs04tab1r07prijmy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs04tab1ar06koniec As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs04tab1ar06zaciatok As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs04tab1br01koniec As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs04tab1br01zaciatok As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs05r48_04odpocet As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs05r48_03odpocet As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs05r48_02strata As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs05r47_04odpocet As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs05r47_03odpocet As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs05r47_02strata As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs17r08 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BD_s01_r12_tin As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BT_s01_r12_do As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BT_s01_r12_od As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCs05r055 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTs12z6pismeno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12z6odstavec As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12z6paragraf As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCs12z6zToho As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs12z6vydavky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs12z6prijmy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTs12z6stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12z5pismeno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12z5odstavec As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12z5paragraf As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BCs12z5zToho As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs12z5vydavky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCs12z5prijmy As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTs12z5stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTs12z4pismeno As ObneDor.Fw.Win.bTextEdit
+End Class
+End Namespace

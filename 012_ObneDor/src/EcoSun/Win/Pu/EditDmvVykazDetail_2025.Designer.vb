@@ -1,0 +1,73 @@
+Namespace EcoSun.Win.Pu
+Partial Class EditDmvVykazDetail_2025
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents XtraScrollableControl1 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditNazovVozidla As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLayoutControlItemNazov As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditSpzVozidla As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BDateEditPrvaEvidencia As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditZanikPovinnosti As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditVznikPovinnosti As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCalcEditVykonMotora As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditObjemMotora As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditPocetNaprav As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditHmotnost As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditVoz2rocna14 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditVoz1rocna14 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditVoz2Rocna16 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditVoz1rocna16 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditVoz2rocna18 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditVoz1rocna18 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditVoz2dni As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditVoz1dni As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditVoz2mesiace As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditVoz1Mesiace As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditVoz2dan As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditVoz1dan As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditVyslednaDan As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditDDPuhrada As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditDDPdodatocne As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditDDPdan As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCheckEditKombinovanaDoprava As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditPohonHybrid As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditPohonPlyn As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditPohonVodik As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditCeleObdobie As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz1M50 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BComboBoxEditOslobodene As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BCheckEditNaves As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditTahac As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BComboBoxEditKategoriaVozidla As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BLookUpVozidlo As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlItemVozidlo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BEmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BCheckEditVoz1M20 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz1M30 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz1M40 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz2M10 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz2M20 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz2M30 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz2M40 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz2M50 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz1M10 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz2L15 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz2L20 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz2L25 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz1L15 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz1L20 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz1L25 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz12O60 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz2N20 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz2N10 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz1N20 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditVoz1N10 As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents SimpleLabelItemVek1 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemVek2 As DevExpress.XtraLayout.SimpleLabelItem
+End Class
+End Namespace

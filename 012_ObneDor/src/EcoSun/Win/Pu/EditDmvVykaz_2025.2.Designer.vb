@@ -1,0 +1,71 @@
+Namespace EcoSun.Win.Pu
+Partial Class EditDmvVykaz_2025
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents BTextEditPopis As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditZamknuty As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents SimpleLabelItem1 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents ButtonEditCestaNaUlozenieXML As ObneDor.Fw.Win.bButtonEdit
+    Friend WithEvents LayCestanaUlozenieDanPrehladov As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BTabbedGroup1 As ObneDor.Fw.Win.bTabbedGroup
+    Friend WithEvents Strana1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents XtraScrollableControl1 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BTextEditB12Stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents XtraScrollableControl2 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents Strana2 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents Strana4 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BDateEditB02DatumNarodenia As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents XtraScrollableControl3 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents BLayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents PictureBox3 As PictureBox
+    Friend WithEvents BDateEditDatumDpDodatocne As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDatumDpDo As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDatumDpOd As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCheckEditB01ZO As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditB01PO As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditB01FO As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BTextEditB01DIC As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB04Meno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB03Priezvisko As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB05TitulZa As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB05TitulPred As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB06ObchodneMeno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB07ObchodneMeno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB11Obec As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB10PSC As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB09SupisneCislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB08Ulica As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB14email As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB13TelefCislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB20email As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB19TelefCislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB18Obec As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB17PSC As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB16SupisneCislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB15Ulica As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB34TelefCislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB33TelefCislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB31Obec As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB30PSC As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB32Stat As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB29SupisneCislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB28Ulica As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB27ObchodneMeno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB24RodneCisloZa As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB24RodneCisloPred As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB23TitulZa As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB26Dic As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB23TitulPred As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB22Meno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditB21Priezvisko As ObneDor.Fw.Win.bTextEdit
+End Class
+End Namespace

@@ -1,0 +1,6 @@
+Namespace EcoSun.Win.Pu
+Partial Class EditUctZavVykazJU
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+End Class
+End Namespace

@@ -1,0 +1,6 @@
+Namespace EcoSun.Win.Pu
+Partial Class ImportWinJU
+    Inherits ImportWinVfp
+
+End Class
+End Namespace

@@ -1,0 +1,129 @@
+Imports ObneDor.Fw.Win
+
+Namespace EcoSun.Win.Pu
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ImportWinJU
+    Inherits ImportWinVfp
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents BLayoutControl1 As bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem2 As bEmptySpaceItem
+    Friend WithEvents BButtonAdresaWinOasis As bButtonEdit
+    Friend WithEvents BMemoEditImport As Fw.Win.bMemoEdit
+    Friend WithEvents LayoutControlItem3 As bLayoutControlItem
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroupImport As bLayoutControlGroup
+    Friend WithEvents BSimpleButtonKoniec As bSimpleButton
+    Friend WithEvents LayoutControlItem6 As bLayoutControlItem
+    Friend WithEvents BSimpleButton1 As bSimpleButton
+    Friend WithEvents LayoutControlItem7 As bLayoutControlItem
+    Friend WithEvents LayoutControlGroupPriebeh As bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem5 As bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem4 As bEmptySpaceItem
+    Friend WithEvents LayoutControlGroupParametre As bLayoutControlGroup
+    Friend WithEvents BSimpleButtonLogSubor As bSimpleButton
+    Friend WithEvents LayoutControlItem13 As bLayoutControlItem
+    Friend WithEvents BCheckEditLogujLenChyby As bCheckEdit
+    Friend WithEvents LayoutControlItem18 As bLayoutControlItem
+    Friend WithEvents BCheckEditAktPolExistDokl As bCheckEdit
+    Friend WithEvents BGridLookUpEditRok As bLookUpEdit
+    Friend WithEvents BTextEdit2 As bTextEdit
+    Friend WithEvents BTextEdit1 As bTextEdit
+    Friend WithEvents btnPripravRok As bSimpleButton
+    Friend WithEvents btnNacitajVFP As bSimpleButton
+    Friend WithEvents LayoutControlGroup7 As bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem7 As bEmptySpaceItem
+    Friend WithEvents BSimpleButton25 As bSimpleButton
+    Friend WithEvents BSimpleButton26 As bSimpleButton
+    Friend WithEvents btnParDen As bButtonImport
+    Friend WithEvents btnDennik As bButtonImport
+    Friend WithEvents btnDph As bButtonImport
+    Friend WithEvents LayoutControlItem14 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem5 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem34 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem2 As bLayoutControlItem
+    Friend WithEvents SimpleLabelItem1 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents EmptySpaceItem3 As bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem6 As bEmptySpaceItem
+    Friend WithEvents LayoutControlItem36 As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem9 As bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem11 As bEmptySpaceItem
+    Friend WithEvents SimpleLabelItem2 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents EmptySpaceItem12 As bEmptySpaceItem
+    Friend WithEvents LayoutControlItem33 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem32 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem9 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem11 As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem15 As bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem16 As bEmptySpaceItem
+    Friend WithEvents LayoutControlItem30 As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem17 As bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem18 As bEmptySpaceItem
+    Friend WithEvents LayoutControlItem42 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem43 As bLayoutControlItem
+    Friend WithEvents btnDennikPS As bButtonImport
+    Friend WithEvents LayoutControlItem16 As bLayoutControlItem
+    Friend WithEvents BSimpleButtonDennik09 As bSimpleButton
+    Friend WithEvents LayoutControlItem17 As bLayoutControlItem
+    Friend WithEvents btnDruhyDok As bButtonImport
+    Friend WithEvents BLayoutControlItem1 As bLayoutControlItem
+    Friend WithEvents btnVlastnaFirma As bButtonImport
+    Friend WithEvents BLayoutControlItem2 As bLayoutControlItem
+    Friend WithEvents btnUzivatelia As bButtonImport
+    Friend WithEvents BLayoutControlItem3 As bLayoutControlItem
+    Friend WithEvents btnHS As bButtonImport
+    Friend WithEvents BLayoutControlItem4 As bLayoutControlItem
+    Friend WithEvents btnPohyby As bButtonImport
+    Friend WithEvents BLayoutControlItem5 As bLayoutControlItem
+    Friend WithEvents btnZakazky As bButtonImport
+    Friend WithEvents BLayoutControlItem7 As bLayoutControlItem
+    Friend WithEvents btnOrgJed As bButtonImport
+    Friend WithEvents BLayoutControlItem8 As bLayoutControlItem
+    Friend WithEvents btnSkupPartnerov As bButtonImport
+    Friend WithEvents BLayoutControlItem9 As bLayoutControlItem
+    Friend WithEvents btnDodod As bButtonImport
+    Friend WithEvents BLayoutControlItem10 As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem10 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents btnImportAll As bSimpleButton
+    Friend WithEvents BLayoutControlItem11 As bLayoutControlItem
+    Friend WithEvents btnImportRest As bSimpleButton
+    Friend WithEvents BLayoutControlItem12 As bLayoutControlItem
+    Friend WithEvents BSimpleButtonVycistiPU As bSimpleButton
+    Friend WithEvents BLayoutControlItem13 As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem8 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem19 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents SimpleLabelItem3 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BCheckEditZachovatNastavenia As bCheckEdit
+    Friend WithEvents BLayoutControlItem14 As bLayoutControlItem
+    Friend WithEvents BCheckEditZachovatCiselniky As bCheckEdit
+    Friend WithEvents BLayoutControlItem15 As bLayoutControlItem
+    Friend WithEvents btOstatnyEM As bButtonImport
+    Friend WithEvents btnOdpisovanyEM As bButtonImport
+    Friend WithEvents btnCiselnikyEM As bButtonImport
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem20 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLayoutControlItem16 As bLayoutControlItem
+    Friend WithEvents BLayoutControlItem17 As bLayoutControlItem
+    Friend WithEvents BTextEditCisloFaPreImport As bTextEdit
+    Friend WithEvents BLayoutControlItem18 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem21 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem22 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents btnJU_agendy As bButtonImport
+    Friend WithEvents LayoutControlItemJuAgendy As bLayoutControlItem
+    Friend WithEvents btnSocialnyFond As bButtonImport
+    Friend WithEvents LayoutControlItemSocialnyFond As bLayoutControlItem
+    Friend WithEvents BEmptySpaceItem1 As bEmptySpaceItem
+    Friend WithEvents btnInePohladavkyZavazky As bButtonImport
+    Friend WithEvents LayoutControlItemInePohladavkyZavazky As bLayoutControlItem
+    Friend WithEvents BCheckEditPokracovatNapriekChybe As bCheckEdit
+    Friend WithEvents BLayoutControlItem6 As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem13 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents btnPrepocty As bButtonImport
+    Friend WithEvents BLayoutControlItem28 As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem14 As DevExpress.XtraLayout.EmptySpaceItem
+End Class
+End Namespace

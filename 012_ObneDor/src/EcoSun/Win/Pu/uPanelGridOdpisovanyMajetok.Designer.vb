@@ -1,0 +1,342 @@
+Imports ObneDor.Fw.Win
+
+Namespace EcoSun.Win.Pu
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class uPanelGridOdpisovanyMajetok
+    Inherits uPanelGrid
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(uPanelGridOdpisovanyMajetok))
+        Me.BarActions = New DevExpress.XtraBars.Bar()
+        Me.BarEditItemVyradene = New DevExpress.XtraBars.BarEditItem()
+        Me.RepositoryItemCheckEditVyradene = New DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit()
+        Me.BarButtonNapocet = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemPrepocet2 = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemZamknutOdpisy = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemOdomknutOdpisy = New DevExpress.XtraBars.BarButtonItem()
+        Me.RepositoryItemTextEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit()
+        Me.RepositoryItemComboBox1 = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
+        Me.BarButtonItemVozidlo = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemPrepocet27823 = New DevExpress.XtraBars.BarButtonItem()
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemCheckEditVyradene, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemTextEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemComboBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BarManagerGrid
+        '
+        Me.BarManagerGrid.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.BarActions})
+        Me.BarManagerGrid.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonNapocet, Me.BarButtonItemZamknutOdpisy, Me.BarButtonItemOdomknutOdpisy, Me.BarEditItemVyradene, Me.BarButtonItemVozidlo, Me.BarButtonItemPrepocet2, Me.BarButtonItemPrepocet27823})
+        Me.BarManagerGrid.MaxItemId = 70
+        Me.BarManagerGrid.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemTextEdit1, Me.RepositoryItemComboBox1, Me.RepositoryItemCheckEditVyradene})
+        '
+        'BarHlavny
+        '
+        Me.BarHlavny.DockRow = 0
+        Me.BarHlavny.OptionsBar.AllowQuickCustomization = False
+        Me.BarHlavny.OptionsBar.DisableClose = True
+        Me.BarHlavny.OptionsBar.DisableCustomization = True
+        Me.BarHlavny.OptionsBar.DrawBorder = False
+        Me.BarHlavny.OptionsBar.DrawDragBorder = False
+        Me.BarHlavny.OptionsBar.UseWholeRow = True
+        '
+        'BarStatic
+        '
+        Me.BarStatic.OptionsBar.AllowQuickCustomization = False
+        Me.BarStatic.OptionsBar.DrawBorder = False
+        Me.BarStatic.OptionsBar.DrawDragBorder = False
+        Me.BarStatic.OptionsBar.UseWholeRow = True
+        '
+        'GridControl
+        '
+        Me.GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridControl.EmbeddedNavigator.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.GridControl.EmbeddedNavigator.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.GridControl.EmbeddedNavigator.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.GridControl.EmbeddedNavigator.TextLocation = DevExpress.XtraEditors.NavigatorButtonsTextLocation.None
+        Me.GridControl.EmbeddedNavigator.ToolTipIconType = DevExpress.Utils.ToolTipIconType.[None]
+        Me.GridControl.Location = New System.Drawing.Point(0, 77)
+        Me.GridControl.Size = New System.Drawing.Size(948, 312)
+        '
+        'BarButtonItemPohladyUlozitAktualny
+        '
+        Me.BarButtonItemPohladyUlozitAktualny.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPohladyUlozitAktualny.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'Bar2
+        '
+        Me.Bar2.FloatLocation = New System.Drawing.Point(34, 173)
+        Me.Bar2.Offset = 0
+        '
+        'BarSubItemTlac
+        '
+        Me.BarSubItemTlac.ImageOptions.Image = CType(resources.GetObject("BarSubItemTlac.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVyber1
+        '
+        Me.BarButtonItemVyber1.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVyber1.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemVyber1.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemVyber1.ImageOptions.LargeImage"), System.Drawing.Image)
+        Me.BarButtonItemVyber1.ItemAppearance.Normal.FontStyleDelta = System.Drawing.FontStyle.Bold
+        Me.BarButtonItemVyber1.ItemAppearance.Normal.Options.UseFont = True
+        '
+        'BarSubItemZaznam
+        '
+        Me.BarSubItemZaznam.ImageOptions.Image = CType(resources.GetObject("BarSubItemZaznam.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarSubItemTabulka
+        '
+        Me.BarSubItemTabulka.ImageOptions.Image = CType(resources.GetObject("BarSubItemTabulka.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'GridView
+        '
+        Me.GridView.OptionsHint.ShowCellHints = False
+        Me.GridView.OptionsHint.ShowFooterHints = False
+        Me.GridView.OptionsView.ShowGroupPanel = False
+        '
+        'BarSubItemDalsie
+        '
+        Me.BarSubItemDalsie.ImageOptions.Image = CType(resources.GetObject("BarSubItemDalsie.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVymaz
+        '
+        Me.BarButtonItemVymaz.Enabled = False
+        Me.BarButtonItemVymaz.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVymaz.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemRefresh
+        '
+        Me.BarButtonItemRefresh.ImageOptions.Image = CType(resources.GetObject("BarButtonItemRefresh.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarCheckItemFilter
+        '
+        Me.BarCheckItemFilter.ImageOptions.Image = CType(resources.GetObject("BarCheckItemFilter.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemFind
+        '
+        Me.BarButtonItemFind.ImageOptions.Image = CType(resources.GetObject("BarButtonItemFind.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemNovy
+        '
+        Me.BarButtonItemNovy.ImageOptions.Image = CType(resources.GetObject("BarButtonItemNovy.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemOprava
+        '
+        Me.BarButtonItemOprava.Enabled = False
+        Me.BarButtonItemOprava.ImageOptions.Image = CType(resources.GetObject("BarButtonItemOprava.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemPivot
+        '
+        Me.BarButtonItemPivot.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPivot.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemExportExcel
+        '
+        Me.BarButtonItemExportExcel.ImageOptions.Image = CType(resources.GetObject("BarButtonItemExportExcel.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemStromObjektu
+        '
+        Me.BarButtonItemStromObjektu.ImageOptions.Image = CType(resources.GetObject("BarButtonItemStromObjektu.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemCopy
+        '
+        Me.BarButtonItemCopy.ImageOptions.Image = CType(resources.GetObject("BarButtonItemCopy.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemHromadnaZmena
+        '
+        Me.BarButtonItemHromadnaZmena.ImageOptions.Image = CType(resources.GetObject("BarButtonItemHromadnaZmena.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemMail
+        '
+        Me.BarButtonItemMail.ImageOptions.Image = CType(resources.GetObject("BarButtonItemMail.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'barButtonItemCriteriaSetting
+        '
+        Me.barButtonItemCriteriaSetting.ImageOptions.Image = CType(resources.GetObject("barButtonItemCriteriaSetting.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVlastnik
+        '
+        Me.BarButtonItemVlastnik.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVlastnik.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemPrehladDatSnap
+        '
+        Me.BarButtonItemPrehladDatSnap.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPrehladDatSnap.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemDash
+        '
+        Me.BarButtonItemDash.ImageOptions.Image = CType(resources.GetObject("BarButtonItemDash.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemDash.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemDash.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemKategorie
+        '
+        Me.BarButtonItemKategorie.ImageOptions.Image = CType(resources.GetObject("BarButtonItemKategorie.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemNastavenia
+        '
+        Me.BarButtonItemNastavenia.ImageOptions.Image = CType(resources.GetObject("BarButtonItemNastavenia.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemNastavenia.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemNastavenia.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'barEditItemSposob1
+        '
+        Me.barEditItemSposob1.ImageOptions.Image = CType(resources.GetObject("barEditItemSposob1.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarSubItemFunkcieBase
+        '
+        Me.BarSubItemFunkcieBase.ImageOptions.Image = CType(resources.GetObject("BarSubItemFunkcieBase.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarSubItemFunkcieBase.ImageOptions.LargeImage = CType(resources.GetObject("BarSubItemFunkcieBase.ImageOptions.LargeImage"), System.Drawing.Image)
+        Me.BarSubItemFunkcieBase.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemZamknutOdpisy), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemOdomknutOdpisy), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemVozidlo, True)})
+        '
+        'BarButtonItemPrezeranie
+        '
+        Me.BarButtonItemPrezeranie.Enabled = False
+        Me.BarButtonItemPrezeranie.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPrezeranie.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemPrezeranie.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemPrezeranie.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarCheckItemQuickSearch
+        '
+        Me.BarCheckItemQuickSearch.ImageOptions.Image = CType(resources.GetObject("BarCheckItemQuickSearch.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarCheckItemQuickSearch.ImageOptions.LargeImage = CType(resources.GetObject("BarCheckItemQuickSearch.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarSubItemServisneNastroje
+        '
+        Me.BarSubItemServisneNastroje.ImageOptions.Image = CType(resources.GetObject("BarSubItemServisneNastroje.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarSubItemServisneNastroje.ImageOptions.LargeImage = CType(resources.GetObject("BarSubItemServisneNastroje.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemZamknutDoklad
+        '
+        Me.BarButtonItemZamknutDoklad.ImageOptions.Image = CType(resources.GetObject("BarButtonItemZamknutDoklad.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemOdomknutDoklad
+        '
+        Me.BarButtonItemOdomknutDoklad.ImageOptions.Image = CType(resources.GetObject("BarButtonItemOdomknutDoklad.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarActions
+        '
+        Me.BarActions.BarName = "Custom 6"
+        Me.BarActions.DockCol = 0
+        Me.BarActions.DockRow = 1
+        Me.BarActions.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.BarActions.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.BarEditItemVyradene, DevExpress.XtraBars.BarItemPaintStyle.Standard), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonNapocet), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemPrepocet2), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemPrepocet27823)})
+        Me.BarActions.OptionsBar.AllowQuickCustomization = False
+        Me.BarActions.OptionsBar.DisableClose = True
+        Me.BarActions.OptionsBar.DisableCustomization = True
+        Me.BarActions.OptionsBar.DrawDragBorder = False
+        Me.BarActions.OptionsBar.UseWholeRow = True
+        Me.BarActions.Text = "Výpočet"
+        Me.BarActions.Visible = False
+        '
+        'BarEditItemVyradene
+        '
+        Me.BarEditItemVyradene.Caption = "Zobraziť vyradené"
+        Me.BarEditItemVyradene.CaptionAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.BarEditItemVyradene.Edit = Me.RepositoryItemCheckEditVyradene
+        Me.BarEditItemVyradene.EditWidth = 110
+        Me.BarEditItemVyradene.Id = 66
+        Me.BarEditItemVyradene.Name = "BarEditItemVyradene"
+        '
+        'RepositoryItemCheckEditVyradene
+        '
+        Me.RepositoryItemCheckEditVyradene.AutoHeight = False
+        Me.RepositoryItemCheckEditVyradene.Caption = "Zobraziť vyradené"
+        Me.RepositoryItemCheckEditVyradene.GlyphAlignment = DevExpress.Utils.HorzAlignment.[Default]
+        Me.RepositoryItemCheckEditVyradene.Name = "RepositoryItemCheckEditVyradene"
+        '
+        'BarButtonNapocet
+        '
+        Me.BarButtonNapocet.Caption = "Prepočet odpisov"
+        Me.BarButtonNapocet.Id = 56
+        Me.BarButtonNapocet.ImageOptions.Image = My.Resources.Resources.autosum_16x16
+        Me.BarButtonNapocet.ImageOptions.LargeImage = My.Resources.Resources.autosum_32x32
+        Me.BarButtonNapocet.Name = "BarButtonNapocet"
+        Me.BarButtonNapocet.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'BarButtonItemPrepocet2
+        '
+        Me.BarButtonItemPrepocet2.Caption = "Prepočet 2"
+        Me.BarButtonItemPrepocet2.Id = 68
+        Me.BarButtonItemPrepocet2.Name = "BarButtonItemPrepocet2"
+        '
+        'BarButtonItemZamknutOdpisy
+        '
+        Me.BarButtonItemZamknutOdpisy.Caption = "Zamknúť odpisy"
+        Me.BarButtonItemZamknutOdpisy.Id = 62
+        Me.BarButtonItemZamknutOdpisy.Name = "BarButtonItemZamknutOdpisy"
+        '
+        'BarButtonItemOdomknutOdpisy
+        '
+        Me.BarButtonItemOdomknutOdpisy.Caption = "Odomknúť odpisy"
+        Me.BarButtonItemOdomknutOdpisy.Id = 63
+        Me.BarButtonItemOdomknutOdpisy.Name = "BarButtonItemOdomknutOdpisy"
+        '
+        'RepositoryItemTextEdit1
+        '
+        Me.RepositoryItemTextEdit1.AutoHeight = False
+        Me.RepositoryItemTextEdit1.Name = "RepositoryItemTextEdit1"
+        '
+        'RepositoryItemComboBox1
+        '
+        Me.RepositoryItemComboBox1.AutoHeight = False
+        Me.RepositoryItemComboBox1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemComboBox1.Name = "RepositoryItemComboBox1"
+        '
+        'BarButtonItemVozidlo
+        '
+        Me.BarButtonItemVozidlo.Caption = "Zobraziť vozidlo"
+        Me.BarButtonItemVozidlo.Id = 67
+        Me.BarButtonItemVozidlo.Name = "BarButtonItemVozidlo"
+        '
+        'BarButtonItemPrepocet27823
+        '
+        Me.BarButtonItemPrepocet27823.Caption = "Prepočet 27.8.23"
+        Me.BarButtonItemPrepocet27823.Id = 69
+        Me.BarButtonItemPrepocet27823.Name = "BarButtonItemPrepocet27823"
+        '
+        'uPanelGridOdpisovanyMajetok
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.Name = "uPanelGridOdpisovanyMajetok"
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemCheckEditVyradene, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemTextEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemComboBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents BarActions As DevExpress.XtraBars.Bar
+    Friend WithEvents BarButtonNapocet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemZamknutOdpisy As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemOdomknutOdpisy As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepositoryItemTextEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents BarEditItemVyradene As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCheckEditVyradene As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents RepositoryItemComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BarButtonItemVozidlo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemPrepocet2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemPrepocet27823 As DevExpress.XtraBars.BarButtonItem
+End Class
+End Namespace

@@ -1,0 +1,6 @@
+Namespace SelneRix.Win.Pu
+Partial Class EditDanovePriznanieVykaz2025
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+End Class
+End Namespace

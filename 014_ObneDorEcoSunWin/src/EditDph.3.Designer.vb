@@ -1,0 +1,5 @@
+Partial Class EditDph
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+
+End Class

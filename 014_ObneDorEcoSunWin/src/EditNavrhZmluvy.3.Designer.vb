@@ -1,0 +1,4 @@
+Partial Class EditNavrhZmluvy
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+End Class

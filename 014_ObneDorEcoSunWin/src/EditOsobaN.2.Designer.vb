@@ -1,0 +1,71 @@
+Imports ObneDor.Fw.Win
+
+Partial Class EditOsobaN
+    Inherits _frmEditDetail
+
+    Friend WithEvents LayoutControlOsoba As bLayoutControl
+    Friend WithEvents BTextEditMeno As bTextEdit
+    Friend WithEvents LayoutControlGroup1 As bLayoutControlGroup
+    Friend WithEvents BTextEditPriezvisko As bTextEdit
+    Friend WithEvents BLookUpTitul As bLookUpEditXpc
+    Friend WithEvents BLookUpFunkcia As bLookUpEditXpc
+    Friend WithEvents LayoutControlItem13 As bLayoutControlItem
+    Friend WithEvents BTextEditCOP As bTextEdit
+    Friend WithEvents BTextEditRodneCislo As bTextEdit
+    Friend WithEvents BDateEditDatumNarodenia As bDateEdit
+    Friend WithEvents BTextEditFunkcia As bTextEdit
+    Friend WithEvents LayoutControlItem21 As bLayoutControlItem
+    Friend WithEvents BLookUpStav As bLookUpEditXpc
+    Friend WithEvents BLookUpDolezitost As bLookUpEditXpc
+    Friend WithEvents BLookUpZdroj As bLookUpEditXpc
+    Friend WithEvents BLookUpKategoria1 As bLookUpEditXpc
+    Friend WithEvents BLookUpKategoria3 As bLookUpEditXpc
+    Friend WithEvents BLookUpKategoria2 As bLookUpEditXpc
+    Friend WithEvents BLookUpZodpovedny As bLookUpEditXpc
+    Friend WithEvents BGridLookUpEditOrganizacia As bGridLookUpEditXno
+    Friend WithEvents BGridLookUpEditXno1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BGridLookUpEditXnoPrevadzka As bGridLookUpEditXno
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BLookUpTitulZa As bLookUpEditXpc
+    Friend WithEvents BLookUpOslovenie As bLookUpEditXpc
+    Friend WithEvents BTextEditTag1 As bTextEdit
+    Friend WithEvents LayoutControlItem17 As bLayoutControlItem
+    Friend WithEvents TabbedControlGroup2 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup12 As bLayoutControlGroup
+    Friend WithEvents LayoutControlGroup10 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem15 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem14 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem16 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem22 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem23 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem24 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem25 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem26 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem27 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem28 As bLayoutControlItem
+    Private WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BTextEditPriezzSlo As bTextEdit
+    Friend WithEvents BTextEditMenozSlo As bTextEdit
+    Friend WithEvents LayoutControlItemMenoZaSlobodna As bLayoutControlItem
+    Friend WithEvents LayoutControlItemPriezZaSlobodna As bLayoutControlItem
+    Friend WithEvents BLookUpEditXpcStatObcianstvo As bLookUpEditXpc
+    Friend WithEvents LayoutControlItem30 As bLayoutControlItem
+    Friend WithEvents BLookUpEditXpcProfesia As bLookUpEditXpc
+    Friend WithEvents LayoutControlItem31 As bLayoutControlItem
+    Friend WithEvents BLookUpEditXpcLoginUzivatel As bLookUpEditXpc
+    Friend WithEvents LayoutControlItem32 As bLayoutControlItem
+    Friend WithEvents BCheckEditOsobaJeSkolena As bCheckEdit
+    Friend WithEvents LayoutControlGroup4 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItemOsobaJeSkolena As bLayoutControlItem
+    Friend WithEvents BLookUpEditHS As bLookUpEdit
+    Friend WithEvents LayoutControlItem36 As bLayoutControlItem
+    Friend WithEvents BDateEditDatumNastupu As bDateEdit
+    Friend WithEvents LayoutControlItem37 As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As bEmptySpaceItem
+    Friend WithEvents BDateEditDatumVystup As bDateEdit
+    Friend WithEvents LayDatumVystup As bLayoutControlItem
+    Friend WithEvents BCalcEditOSC As bCalcEdit
+    Friend WithEvents LayOsobneCisloOSC As bLayoutControlItem
+    Friend WithEvents LayoutControlItem3 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem12 As bLayoutControlItem
+End Class

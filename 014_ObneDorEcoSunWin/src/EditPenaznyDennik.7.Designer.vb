@@ -1,0 +1,4 @@
+Partial Class EditPenaznyDennik
+    Inherits EditPenaznyDennikBase
+
+End Class

@@ -1,0 +1,7 @@
+Partial Class EditPenaznyDennikOld
+    Inherits EditPenaznyDennikBaseOld
+#Region "Windows Form Designer generated code"
+
+#End Region
+
+End Class

@@ -1,0 +1,6 @@
+Imports ObneDor.Fw.Win
+
+Partial Class EditPokladnicnyDoklad
+    Inherits EditPokladnicnyDokladBase
+
+End Class

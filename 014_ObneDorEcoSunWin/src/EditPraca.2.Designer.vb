@@ -1,0 +1,50 @@
+Partial Class EditPraca
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents LayoutControlItem34 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem36 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem17 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem10 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents BTimeEditPocSum As ObneDor.Fw.Win.bTimeEdit
+    Friend WithEvents BSearchLookUpEditXnoPripad As bSearchLookUpEditXnoPripad
+    Friend WithEvents GridView7 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditXnoUloha As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditXnoPrev As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditXnoOrga As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView5 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BGridLookUpEditXnoPouzUloh As ObneDor.Fw.Win.bGridLookUpEditXno
+    Friend WithEvents GridView8 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BGridLookUpEditXnoPouzPrip As ObneDor.Fw.Win.bGridLookUpEditXno
+    Friend WithEvents GridView6 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BGridLookUpEditXnoPouzPrev As ObneDor.Fw.Win.bGridLookUpEditXno
+    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BGridLookUpEditXnoPouzOrg As ObneDor.Fw.Win.bGridLookUpEditXno
+    Friend WithEvents BGridLookUpEditXno1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BRadioGroup1 As ObneDor.Fw.Win.bRadioGroup
+    Friend WithEvents BLookUpEditXnoPracZarad As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents BLookUpEditXnoVozidlo As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents BLookUpEditXnoDP As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents BSimpleButtonNowKon As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonNowZac As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonClear As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonStop As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonPlay As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BTimeEdit1Trvanie As ObneDor.Fw.Win.bTimeEdit
+    Friend WithEvents BTimeEditKoniec As ObneDor.Fw.Win.bTimeEdit
+    Friend WithEvents BTimeEditZaciatok As ObneDor.Fw.Win.bTimeEdit
+    Friend WithEvents BDateEditKoniec As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditZaciatok As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCheckEditFakturovatMaterial As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditFakturovatPracu As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BMemoEditMaterial As ObneDor.Fw.Win.bMemoEdit
+    Friend WithEvents BMemoEditPopisPrace As ObneDor.Fw.Win.bMemoEdit
+    Friend WithEvents BLookUpEditXnoVykonal As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlGroup2 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+End Class

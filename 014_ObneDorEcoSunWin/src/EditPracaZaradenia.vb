@@ -1,0 +1,43 @@
+Imports DevExpress.Xpo 
+Imports ObneDor.Fw.Win
+Imports ObneDor.Fw.Data
+Imports ObneDor.EcoSun.Data
+Public Class EditPracaZaradenia  
+    Inherits _frmEditDetail
+
+    ''' <summary>
+    ''' Leaves all fields unbound; only the other constructor binds them.
+    ''' </summary>
+    Public Sub New()
+
+        ' This call is required by the designer.
+        InitializeComponent()
+    End Sub
+
+    Public Sub New(EDP As EditDetailParametre)
+        MyBase.New(EDP)
+
+        ' This call is required by the designer.
+        InitializeComponent()
+        ' Bindings must come after InitializeComponent, because they attach to the controls it
+        ' creates.
+        Me.InitProperties()
+    End Sub
+
+    Private Sub InitProperties()
+        Me.BindXpoTextEdit(BTextEditPopis, tPracaZaradenie.Fields.Popis.PropertyName)
+        Me.BindXpoDateEdit(BDateEditDatum, tPracaZaradenie.Fields.Datum.PropertyName)
+        ' Both lookup lists load through EditUnitOfWork, the same session as the edited record, so
+        ' XPO can store a picked class or work type as its reference.
+        Me.BindXpoLookup(BLookUpTrieda, tPracaZaradenie.Fields.IDTriedy.PropertyName, New XPCollectionSun(Me.EditUnitOfWork, GetType(tPracaTrieda)), tPracaZaradenie.Fields.Trieda.PropertyName & "!", tPracaTrieda.Fields.IDTriedy.PropertyName, tPracaTrieda.Fields.Sadzba.PropertyName, tPracaTrieda.Fields.Popis.PropertyName)
+        Me.BindXpoLookup(BLookUpEditXnoPost, tDruhPrace.Fields.Nazov.PropertyName, New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhPrace)), tPracaZaradenie.Fields.DruhPrace.PropertyName & "!", tDruhPrace.Fields.Nazov.PropertyName, tDruhPrace.Fields.Popis.PropertyName)
+
+        Me.InitPanels()
+    End Sub
+    Public Overrides Sub InitPanels()
+    End Sub
+
+    Private Sub EditHS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+    End Sub
+End Class

@@ -1,0 +1,4 @@
+Partial Class EditPredpisUlohy
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+End Class

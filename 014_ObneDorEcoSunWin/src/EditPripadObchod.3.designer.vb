@@ -1,0 +1,4 @@
+Partial Class EditPripadObchod
+    Inherits EditPripadBase
+
+End Class

@@ -1,0 +1,125 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class EditPripadReklamacia
+    Inherits ObneDor.EcoSun.Win.EditPripadBase
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents BLayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLayoutControlItem6 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem4 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem3 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLayoutControlItem1 As Fw.Win.bLayoutControlItem
+    Friend WithEvents UPanelOsoba1 As ObneDor.EcoSun.Win.uPanelOsoba
+    Friend WithEvents tabPolozky As Fw.Win.bXtraTabPage
+    Friend WithEvents LayoutDatumPredaja As Fw.Win.bLayoutControlItem
+    Friend WithEvents EditDatumPredaja As Fw.Win.bDateEdit
+    Friend WithEvents LayoutPrislusenstvo As Fw.Win.bLayoutControlItem
+    Friend WithEvents EditPrislusenstvo As Fw.Win.bMemoEdit
+    Friend WithEvents LayoutSatvPriPreberani As Fw.Win.bLayoutControlItem
+    Friend WithEvents EditStavPriPreberani As Fw.Win.bMemoEdit
+    Friend WithEvents EmptySpaceItem15 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutPopisPrac As Fw.Win.bLayoutControlItem
+    Friend WithEvents EditPopisPrac As Fw.Win.bMemoEdit
+    Friend WithEvents LayoutPopisZavady As Fw.Win.bLayoutControlItem
+    Friend WithEvents EditPopisZavady As Fw.Win.bMemoEdit
+    Friend WithEvents BLayoutControlGroup1 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents tabSpravy As Fw.Win.bXtraTabPage
+    Friend WithEvents LayoutControlItemOrganizacia1 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BSearchLookUpEditPartner As Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents GridView5 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents EmptySpaceItem2 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents BCheckedComboBoxDalsiZodp As Fw.Win.bCheckedComboBoxEdit
+    Friend WithEvents LayoutControlItem87 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem14 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem13 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem12 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem11 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem10 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem9 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem5 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem6 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BDateEditUzavrete As Fw.Win.bDateEdit
+    Friend WithEvents EmptySpaceItem6 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem4 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem7 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem5 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditVynosy As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem46 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditPopis2 As Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItemPopis2 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BDateEditOtvorene As Fw.Win.bDateEdit
+    Friend WithEvents LayoutControlItem26 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditVynosyPlan As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem9 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem8 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpVytvoril As Fw.Win.bLookUpEditXpc
+    Friend WithEvents BDateEditDatumVytvorenia As Fw.Win.bDateEdit
+    Friend WithEvents LayoutControlItem4 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpPodkategoria As Fw.Win.bLookUpEditXpc
+    Friend WithEvents EmptySpaceItem3 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem1 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem18 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckDokonceny As Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem14 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditPercenta As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem24 As Fw.Win.bLayoutControlItem
+    Friend WithEvents ImageComboBoxEditPriorita As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem12 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpStav As Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem10 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpZodpovedny As Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem11 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BDateEditTerminDokoncenia As Fw.Win.bDateEdit
+    Friend WithEvents LayoutControlItem3 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpKategoria As Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem13 As Fw.Win.bLayoutControlItem
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BGridLookUpEditNadProjekt As ObneDor.EcoSun.Win.bSearchLookUpEditLinqPripad
+    Friend WithEvents LayoutControlGroup4 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItemPopis As Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditPopis As Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem2 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditCislo As Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlGroup3 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItemOrganizacia As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroup2 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents tabVykazPrac As Fw.Win.bXtraTabPage
+    Friend WithEvents tabPrilohy As Fw.Win.bXtraTabPage
+    Friend WithEvents tabZariadenia As Fw.Win.bXtraTabPage
+    Friend WithEvents tabPodpripady As Fw.Win.bXtraTabPage
+    Friend WithEvents LayoutControlItem1 As Fw.Win.bLayoutControlItem
+    Friend WithEvents tabUlohy As Fw.Win.bXtraTabPage
+    Friend WithEvents tabPoznamka As Fw.Win.bXtraTabPage
+    Friend WithEvents BXtraTabControl1 As Fw.Win.bXtraTabControl
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BGridLookUpEditOrganizacia As Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents LayoutControlGroup1 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControl1 As Fw.Win.bLayoutControl
+    Friend WithEvents BGridLookUpEditPrevadzka As Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BCheckedComboBoxSleduju As Fw.Win.bCheckedComboBoxEdit
+    Friend WithEvents EmptySpaceItem8 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLayoutControlItem2 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BGridLookUpEditZariadenie As Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditLinq1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BLookUpEditStavUctovny As Fw.Win.bLookUpEditXpc
+
+    Friend WithEvents BCheckedComboBoxEditXpcPodKategorie As Fw.Win.bCheckedComboBoxEditXpc
+    Friend WithEvents BLayoutControlItemPodKategorie As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpKategoria2 As Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLayoutControlItemKategoria2 As Fw.Win.bLayoutControlItem
+
+    Friend WithEvents tabPI As Fw.Win.bXtraTabPage
+    Friend WithEvents tabVI As Fw.Win.bXtraTabPage
+    Friend WithEvents tabVE As Fw.Win.bXtraTabPage
+    Friend WithEvents tabPE As Fw.Win.bXtraTabPage
+    Friend WithEvents tabStavyKariet As Fw.Win.bXtraTabPage
+    Friend WithEvents BCheckEditSledovakAkoZakazku As Fw.Win.bCheckEdit
+    Friend WithEvents tabOD As Fw.Win.bXtraTabPage
+    Friend WithEvents tabBilancia As Fw.Win.bXtraTabPage
+    Friend WithEvents BCalcEditDobaSplatnosti As Fw.Win.bCalcEdit
+
+End Class

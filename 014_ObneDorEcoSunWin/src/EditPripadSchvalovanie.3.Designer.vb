@@ -1,0 +1,4 @@
+Partial Class EditPripadSchvalovanie
+    Inherits ObneDor.EcoSun.Win.EditPripadBase
+
+End Class

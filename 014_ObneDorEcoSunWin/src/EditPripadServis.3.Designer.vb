@@ -1,0 +1,4 @@
+Partial Class EditPripadServis
+    Inherits EditPripadBase
+
+End Class

@@ -1,0 +1,72 @@
+Imports ObneDor.Fw.Win
+
+Partial Class EditTypDokladu
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents LayoutControlItem8 As bLayoutControlItem
+    Friend WithEvents BLabelControlCiara3 As bLabelControlCiara
+    Friend WithEvents BLabelControlCiara2 As bLabelControlCiara
+    Friend WithEvents LayoutControlItem9 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem10 As bLayoutControlItem
+    Friend WithEvents SimpleLabelItem1 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents EmptySpaceItem8 As bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem2 As bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem9 As bEmptySpaceItem
+    Friend WithEvents BCheckEditZariadenie As bCheckEdit
+    Friend WithEvents BCheckEditOrganizacia As bCheckEdit
+    Friend WithEvents BCheckEditZamestnanec As bCheckEdit
+    Friend WithEvents LayoutControlItemZamestnanec As bLayoutControlItem
+    Friend WithEvents LayoutControlItemOrganizacia As bLayoutControlItem
+    Friend WithEvents LayoutControlItemZariadenia As bLayoutControlItem
+    Friend WithEvents BLookUpEditProtiTypObjFa As bLookUpEdit
+    Friend WithEvents LayoutProtiTypObjFa As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem12 As bEmptySpaceItem
+    Friend WithEvents BLookUpEditCP_OBJ As bLookUpEdit
+    Friend WithEvents BLookUpEditCP_FA As bLookUpEdit
+    Friend WithEvents LayoutLayoutProtiTypCP_FA As bLayoutControlItem
+    Friend WithEvents LayoutLayoutProtiTypCP_OBJ As bLayoutControlItem
+    Friend WithEvents BLookUpEditSablona1 As bLookUpEditSablona
+    Friend WithEvents LayoutControlItemMailDL As bLayoutControlItem
+    Friend WithEvents BLookUpEditSablona2 As bLookUpEditSablona
+    Friend WithEvents LayoutControlItemMailFA As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BEditReport1 As bEditReport
+    Friend WithEvents BLayoutControlItemReportDL As bLayoutControlItem
+    Friend WithEvents BEditReport2 As bEditReport
+    Friend WithEvents BLayoutControlItemReportFA As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BImageComboBoxEditZaokruhlovanieCM As bImageComboBoxEdit
+    Friend WithEvents BImageComboBoxEditZaokruhlovanie As bImageComboBoxEdit
+    Friend WithEvents BLayoutControlItemZaokruhlovanie As bLayoutControlItem
+    Friend WithEvents BLayoutControlItemZaokruhlovanieCM As bLayoutControlItem
+    Friend WithEvents SimpleLabelItem2 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItem3 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents EmptySpaceItem11 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BImageComboBoxEditFormaUhrady As bImageComboBoxEdit
+    Friend WithEvents EmptySpaceItem13 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLayoutControlItemFormaUhrady As bLayoutControlItem
+    Friend WithEvents SimpleLabelItem4 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItem5 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents EmptySpaceItem14 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem16 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLookUpEditXpcMena As bLookUpEditXpc
+    Friend WithEvents BLayoutControlItemMena As bLayoutControlItem
+    Friend WithEvents BLookUpEditZakladnu2 As bLookUpEditXpc
+    Friend WithEvents LayoutControlItemZaklZniz2 As bLayoutControlItem
+    Friend WithEvents BLookUpEditPokladna As bLookUpEdit
+    Friend WithEvents LayCtrPokladna As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LookUpEditDphSadzbaZakladna As bLookUpEdit
+    Friend WithEvents LookUpEditDphSadzbaZnizena As bLookUpEdit
+    Friend WithEvents BLayoutControlItemZnizenaSadzba As bLayoutControlItem
+    Friend WithEvents BLayoutControlItemZakladnaSadzba As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem7 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem18 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BCheckEditNepozivat As bCheckEdit
+    Friend WithEvents BLayoutControlItem1 As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem19 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem21 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLookUpEditHS As bLookUpEditXpc
+    Friend WithEvents BLayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents SimpleLabelItem6 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BCheckEditBezhotovostna As bCheckEdit
+    Friend WithEvents layBezhotovostnaPlatba As bLayoutControlItem
+    Friend WithEvents BLookUpEditProtiSklad As bLookUpEdit
+End Class

@@ -1,0 +1,62 @@
+Partial Class EditUloha
+    Inherits EditUlohaBase
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents BDateEditZmenene As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BMemoEditKomentar As ObneDor.Fw.Win.bMemoEdit
+    Friend WithEvents BDateEditTerminDo As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents LayoutControlTerminDokonceniaDo As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditTrvanie As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditCesta As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BSimpleButtonPoduloha As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonNovaUloha As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem14 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpPripadStav As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BCheckDokoncena As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BDateEditZmeneneDo As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BTextEditDayHours As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLookUpUctStav As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem21 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTimerStopky As ObneDor.Fw.Win.bTimer
+    Friend WithEvents BTimeSpanEditTrvanie As ObneDor.Fw.Win.bTimeSpanEditN
+    Friend WithEvents LayoutControlItem23 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpKat1 As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpKat3 As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpKat2 As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlKat2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlKat3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditTag As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlTag As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BDateEditTermin As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCheckEditKalendar As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BGridLookUpEditOrganizaciaPripad As ObneDor.Fw.Win.bGridLookUpEditXno
+    Friend WithEvents TabbedControlGroup2 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlItem26 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem25 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem17 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents GroupUloha As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLookUpEditPrevadzkaPripad As ObneDor.Fw.Win.bGridLookUpEditXno
+    Friend WithEvents bTextEditPredmet As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents bTextEditMiesto As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BDateEditKoniec As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditZaciatok As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BTimeEditKoniec As ObneDor.Fw.Win.bTimeEdit
+    Friend WithEvents BTimeEditZaciatok As ObneDor.Fw.Win.bTimeEdit
+    Friend WithEvents edLabel As DevExpress.XtraScheduler.UI.AppointmentLabelEdit
+    Friend WithEvents edStatus As DevExpress.XtraScheduler.UI.AppointmentStatusEdit
+    Friend WithEvents LayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BMemoEditPopisUlohy As ObneDor.Fw.Win.bMemoEdit
+    Friend WithEvents BLookUpEditZadal As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents BLookUpEditZodpovedny As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditZariadeniePripad As ObneDor.Fw.Win.bGridLookUpEditXno
+    Friend WithEvents BGridLookUpEditXno1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GroupPodrobnosti As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents GroupKalendar As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem19 As ObneDor.Fw.Win.bLayoutControlItem
+
+End Class

@@ -1,0 +1,6 @@
+Imports ObneDor.Fw.Win
+
+Partial Class EditVozidlo
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+End Class

@@ -1,0 +1,117 @@
+Imports ObneDor.Fw.Data
+Imports ObneDor.Fw.Win
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class EditVozidlo
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BTextEditSpz As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItemSPZ As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditNazovVozidla As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItemNazov As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditSpotrebaMesto As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTextEditPriemernaSpotreba As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItemSpotrebaPr As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemSpotrebaMesto As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditSluzobneVozidlo As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItemSluzobne As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditObjemMotora As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItemObjMotora As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditVIN As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItemVIN As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditObjemNadrze As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItemObjemNadrze As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditDruhMotorOlej As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditObjemMotorovyOlej As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItemObjOleja As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemDruhOleja As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditRozmerPneu As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditRozmerDisku As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItemDisky As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemPneu As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditPocitatNahrady As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItemNahrady As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents bDateEditStavKDatumu As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BTextEditStavNadrze As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTextEditStavTachometra As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItemTachometer As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemNadrz As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemNadrzDatum As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditXnoHS As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents BLookUpEditXnoDruhPaliva As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents BLookUpEditXnoDruhVozidla As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlItemDruh As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemPalivo As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemHS As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditUzitkovaHmotnost As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BTextEditUloznyObjem As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItemNosnost As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemUloznyObj As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem4 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BTabbedGroup1 As ObneDor.Fw.Win.bTabbedGroup
+    Friend WithEvents BLayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BLayoutControlGroup2 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BTextEditVykonMotora As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItemVykonMotora As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BTextEditHmotnostVozidla As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItemHmotnostVozidla As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BTextEditPocetNaprav As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItemPocetNaprav As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BTextEditObjemMotora1 As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItemObjMotora1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents bDateEditStavDatumPrvejEvidencie As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents LayoutControlItemDatumPrvejEvidencie As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents bDateEditStavVznikDanovejPovinnosti As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents LayoutControlItemVznikDanovejPovinnosti As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents bDateEditStavZanikDanovejPovinnosti As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents LayoutControlItemZanikDanovejPovinnosti As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BEmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BCheckEditTahac As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItemTahac As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BCheckEditNaves As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItemNaves As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BEmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BCheckEditDmvOslobodene As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItemDmvOslobodene As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BCheckEditVozidloHybridne As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItemVozidloHybridne As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BCheckEditVozidloVodik As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItemVozidloVodik As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BCheckEditPlynovyPohon As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItemPlynovyPohon As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BImageComboBoxKategoria As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BEmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItemKategoria As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BEmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem6 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BImageComboBoxPar3 As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItemPar3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BImageComboBoxPar4 As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItemPar4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents UPanelGridVyuzitie As uPanelGridRok
+    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditSpz1 As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItemSPZ1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BCheckEditVozidloKombinovanaDoprava As bCheckEdit
+    Friend WithEvents LayoutControlItemVozidloKombinovanaDoprava As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BCheckEditElektrickyPohon As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItemElektrickyPohon As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditZodpovednaOsoba As bLookUpEdit
+    Friend WithEvents BLayoutControlItem2 As bLayoutControlItem
+    Friend WithEvents BImageComboBoxTypHnacichNaprav As bImageComboBoxEdit
+    Friend WithEvents BImageComboBoxDruhKaroserie As bImageComboBoxEdit
+    Friend WithEvents BLayoutControlItem3 As bLayoutControlItem
+    Friend WithEvents BLayoutControlItem4 As bLayoutControlItem
+    Friend WithEvents BCheckEditPocitatSkutSp As bCheckEdit
+    Friend WithEvents BLayoutControlItem5 As bLayoutControlItem
+    Friend WithEvents BTextEditHmotnostVozidlaSupravy As bCalcEdit
+    Friend WithEvents LayoutControlItemHmotnostVozidlaSupravy As bLayoutControlItem
+End Class

@@ -1,0 +1,4 @@
+Partial Class EditVycisleniePravo
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+End Class

@@ -1,0 +1,65 @@
+Partial Class EditWfs
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BTextEditPopis As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditCisloDokladu As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents pBSearchLookUpEditDefinicia As ObneDor.Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditLinqDodavatel As ObneDor.Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditLinqSchvalujeOrganizacia As ObneDor.Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditLinqHS As ObneDor.Fw.Win.bSearchLookUpEditLinq
+    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BLookUpEditTyp As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents BCalcEditSuma As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BDateEditDatumSplatnosti As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDatum As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BXtraTabControl1 As ObneDor.Fw.Win.bXtraTabControl
+    Friend WithEvents BXtraTabPageDokumenty As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents BXtraTabPageKroky As ObneDor.Fw.Win.bXtraTabPage
+    Friend WithEvents LayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BSimpleButtonZacatSchvalovanie As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlGroup2 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents laySuma As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents layCisloDokladu As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents layDatum As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem9 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemDodavatel As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemZacatSchvalovanie As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BButtonEditOtvorAktualKrok As ObneDor.Fw.Win.bButtonEditOtvor
+    Friend WithEvents BButtonEditOtvorPredoslyKrok As ObneDor.Fw.Win.bButtonEditOtvor
+    Friend WithEvents LayoutControlItem17 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem14 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BImageComboBoxStav As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BImageComboBoxPredbeznyStav As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem16 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditPocKrokov As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem18 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BarButtonItemDiagram As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BDateEditUkoncene As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents LayoutControlItem20 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem6 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents PdfViewer1 As ObneDor.Fw.Win.uPanelPdf
+    Friend WithEvents LayoutControlItem21 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents SplitterItem2 As ObneDor.Fw.Win.bSplitterItem
+    Friend WithEvents EmptySpaceItem8 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RatingControl5 As DevExpress.XtraEditors.RatingControl
+    Friend WithEvents RatingControl4 As DevExpress.XtraEditors.RatingControl
+    Friend WithEvents RatingControl3 As DevExpress.XtraEditors.RatingControl
+
+End Class

@@ -1,0 +1,5 @@
+Partial Class EditZamestnanec
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Private WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+End Class

@@ -1,0 +1,189 @@
+''' <summary>
+''' Members without an explicit value number from 0 in declaration order.
+''' </summary>
+Public Enum eImportType
+    <System.ComponentModel.Description("Import zariadení a súvis. tabuliek")>
+    Zariadenia
+End Enum
+
+Public Enum eTlacakZalozka
+    Všetky
+    Aktuálne
+    Obľúbené
+End Enum
+
+Public Enum eOblubeneStav
+    Nie
+    Viditelny
+    Skryty
+End Enum
+
+''' <summary>
+''' Numbering starts at 1, so an unassigned variable holds 0, which matches no member.
+''' </summary>
+Public Enum eTlacCezKlaves
+    Klaves = 1
+    AltPlusKlaves = 2
+    Ziadny = 3
+End Enum
+
+Public Enum eRezimPaneluStromKat
+    Ciselnik
+    Zaznam
+    Filter
+End Enum
+
+Public Enum eAkeSaldo
+    Saldo
+    Úhrada
+    Predpis
+End Enum
+
+''' <summary>
+''' Implicit values run 0 to 8 in declaration order; inserting a member shifts every later one.
+''' </summary>
+Public Enum eDatumUloha
+    <Fw.Data.DescriptionEN("Yesterday")> Včera
+    <Fw.Data.DescriptionEN("Today")> Dnes
+    <Fw.Data.DescriptionEN("Tomorrow")> Zajtra
+    <Fw.Data.DescriptionEN("Last week")> MinulýTýždeň
+    <Fw.Data.DescriptionEN("This week")> TentoTýždeň
+    <Fw.Data.DescriptionEN("Next week")> BudúciTýždeň
+    <Fw.Data.DescriptionEN("Last month")> MinulýMesiac
+    <Fw.Data.DescriptionEN("This month")> TentoMesiac
+    <Fw.Data.DescriptionEN("Next month")> BudúciMesiac
+End Enum
+
+Public Enum eKalendar
+    <Fw.Data.DescriptionEN("None")> Nič
+    <Fw.Data.DescriptionEN("Calendar")> Kalendar
+    <Fw.Data.DescriptionEN("Form")> Formular
+End Enum
+
+Public Enum ePoslatMailing
+    <Fw.Data.DescriptionEN("To selected")> Oznacenym
+    <Fw.Data.DescriptionEN("To all")> Vsetkym
+    <Fw.Data.DescriptionEN("To selected for offline")> VybranymPreOffline
+End Enum
+
+Public Enum eCoDatUcet
+    ucet
+    precislo
+    kodBanky
+    iban
+    BIC
+End Enum
+
+''' <summary>
+''' typ2 to typ4 take 2 to 4; 0 is not a member.
+''' </summary>
+Public Enum eAkyTyp
+    typ1 = 1
+    typ2
+    typ3
+    typ4
+End Enum
+
+''' <summary>
+''' Nedefinovane is -1, so PodlaGridu gets 0 and is what an unassigned variable holds; Vlastne
+''' is 1, Nastavenia 2.
+''' </summary>
+Public Enum eGroupNastavenieTlace
+    Nedefinovane = -1
+    PodlaGridu
+    Vlastne
+    Nastavenia
+End Enum
+
+Public Enum eNastavenieParamPrvku
+    Globalne
+    Pouzivatel
+    Skupina
+    Pocitac
+End Enum
+
+''' <summary>
+''' Values are explicit, so reordering members does not change their numbers.
+''' </summary>
+Public Enum ClassType
+    KoniecOk = 0
+    KoniecNo = 1
+    Hlavny = 2
+    Krok = 3
+    NoKrok = 4
+    KrokOk = 5
+    Priloha = 6
+End Enum
+
+Public Enum ConnectorClassType
+    StartConector = 0
+    ZamietaciKonector = 1
+    SchvalovaciKonector = 2
+    Schvalene = 3
+    Zamietnute = 4
+    PrilohaKonektor = 5
+End Enum
+
+''' <summary>
+''' Values are explicit and not in order (Cmms 17 follows ParamTlace 18); VB accepts duplicate
+''' values silently, so check a new number is unused. No member is 0.
+''' </summary>
+Public Enum eTreeUroven
+    Root = -1
+    Aplikácia = 1
+    Oasis = 2
+    Pu = 3
+    CrmPro = 4
+    Pam = 5
+    Esc = 6
+    Ju = 7
+    Vtz = 8
+    Ine = 9
+    Licencie = 10
+    LicencieKey = 11
+    GenerKey = 12
+    Shoper = 13
+    Melvavel = 14
+    MobilneAplikacie = 15
+    EcoSun = 16
+    ParamTlace = 18
+    Cmms = 17
+    Utz = 19
+    BI = 20
+    Periferia = 21
+    Nic = 959
+    LicencieCrm = 120
+    LicenciePro = 124
+    LicencieVtz = 121
+    LicencieEsc = 122
+    LicenciePam = 123
+    LicencieShop = 166
+    LicencieMELVAVEL = 167
+    LicencieBI = 174
+    Vlastnafirma = 125
+    viditelnostCRM = 133
+    viditelnostPRO = 180
+    viditelnostVTZ = 141
+    viditelnostUTZ = 149
+    viditelnostFENREVEL = 147
+    VtzPrehliadky = 142
+    VtzMerania = 158
+    VtzSkolenia = 143
+    VtzOsvedcenia = 144
+    VtzSablonyVychodiskove = 145
+    VtzSablonyPrevadzkove = 146
+    UtzPrehliadky = 148
+    LicencieFENREVEL = 168
+    LicencieJU = 169
+    LicenciePU = 170
+    LicencieCMMS = 171
+    LicencieUtz = 172
+    CrmSpecialne = 173
+    ProVyjazdy = 175
+    CmmsUdrzba = 176
+    ProOOPP = 403
+    ProOsvedcenia = 404
+    ProImportDocuX = 405
+    FenrevelImportDocuX = 406
+    ProSkolenia = 407
+End Enum

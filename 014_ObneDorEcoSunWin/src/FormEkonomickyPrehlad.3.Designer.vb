@@ -1,0 +1,4 @@
+Partial Class FormEkonomickyPrehlad
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+End Class

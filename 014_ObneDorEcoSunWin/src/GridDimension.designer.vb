@@ -1,0 +1,102 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class GridDimension
+    Inherits bXtraFormEcoSun
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridDimension))
+        Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
+        Me.UPanelGridHS = New ObneDor.Fw.Win.uPanelGrid()
+        Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
+        Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
+        CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BLayoutControl1.SuspendLayout()
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BLayoutControl1
+        '
+        Me.BLayoutControl1.Controls.Add(Me.UPanelGridHS)
+        resources.ApplyResources(Me.BLayoutControl1, "BLayoutControl1")
+        Me.BLayoutControl1.Name = "BLayoutControl1"
+        Me.BLayoutControl1.OptionsFocus.AllowFocusGroups = False
+        Me.BLayoutControl1.OptionsView.UseSkinIndents = False
+        Me.BLayoutControl1.Root = Me.LayoutControlGroup1
+        '
+        'UPanelGridHS
+        '
+        Me.UPanelGridHS.AktivnyRowGriduOID = New System.Guid("00000000-0000-0000-0000-000000000000")
+        Me.UPanelGridHS.DataSource = Nothing
+        resources.ApplyResources(Me.UPanelGridHS, "UPanelGridHS")
+        Me.UPanelGridHS.Name = "UPanelGridHS"
+        Me.UPanelGridHS.NazovPracovnehoPrvku = Nothing
+        Me.UPanelGridHS.NechcemNacitavatPohlady = False
+        Me.UPanelGridHS.NechcemSpravuFiltrov = False
+        Me.UPanelGridHS.NotSaveRestore = False
+        Me.UPanelGridHS.oAplikaciaData = Nothing
+        Me.UPanelGridHS.oAplikaciaWin = Nothing
+        Me.UPanelGridHS.PivotForm = Nothing
+        Me.UPanelGridHS.PovolDragDropNaPaneli = False
+        Me.UPanelGridHS.RokVisible = False
+        Me.UPanelGridHS.SchovavatTooBar = False
+        Me.UPanelGridHS.SchovavatZalozku = False
+        Me.UPanelGridHS.Uow = Nothing
+        '
+        'LayoutControlGroup1
+        '
+        resources.ApplyResources(Me.LayoutControlGroup1, "LayoutControlGroup1")
+        Me.LayoutControlGroup1.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+        Me.LayoutControlGroup1.GroupBordersVisible = False
+        Me.LayoutControlGroup1.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
+        Me.LayoutControlGroup1.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlGroup1.Name = "LayoutControlGroup1"
+        Me.LayoutControlGroup1.OptionsItemText.TextToControlDistance = 5
+        Me.LayoutControlGroup1.Size = New System.Drawing.Size(461, 321)
+        Me.LayoutControlGroup1.TextVisible = False
+        '
+        'LayoutControlItem1
+        '
+        Me.LayoutControlItem1.Control = Me.UPanelGridHS
+        resources.ApplyResources(Me.LayoutControlItem1, "LayoutControlItem1")
+        Me.LayoutControlItem1.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem1.Name = "LayoutControlItem1"
+        Me.LayoutControlItem1.Size = New System.Drawing.Size(461, 321)
+        Me.LayoutControlItem1.TextSize = New System.Drawing.Size(0, 0)
+        Me.LayoutControlItem1.TextToControlDistance = 0
+        Me.LayoutControlItem1.TextVisible = False
+        '
+        'GridDimension
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.Controls.Add(Me.BLayoutControl1)
+        Me.Name = "GridDimension"
+        CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.BLayoutControl1.ResumeLayout(False)
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents BLayoutControl1 As Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents UPanelGridHS As Fw.Win.uPanelGrid
+    Friend WithEvents LayoutControlItem1 As Fw.Win.bLayoutControlItem
+End Class

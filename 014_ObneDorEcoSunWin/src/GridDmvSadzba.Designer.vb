@@ -1,0 +1,134 @@
+Imports ObneDor.Fw.Win
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class GridDmvSadzba
+    Inherits bXtraFormEcoSun
+
+    'XtraForm overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+    Me.components = New System.ComponentModel.Container()
+    Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridDmvSadzba))
+    Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
+    Me.UPanelGridHS = New ObneDor.Fw.Win.uPanelGrid()
+    Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
+    Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
+    CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+    Me.BLayoutControl1.SuspendLayout()
+    CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).BeginInit()
+    CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+    Me.SuspendLayout()
+    '
+    'BLayoutControl1
+    '
+    Me.BLayoutControl1.Controls.Add(Me.UPanelGridHS)
+    resources.ApplyResources(Me.BLayoutControl1, "BLayoutControl1")
+    Me.BLayoutControl1.Name = "BLayoutControl1"
+    Me.BLayoutControl1.OptionsCustomizationForm.DesignTimeCustomizationFormPositionAndSize = New System.Drawing.Rectangle(515, 123, 250, 350)
+    Me.BLayoutControl1.OptionsFocus.AllowFocusGroups = False
+    Me.BLayoutControl1.OptionsView.UseSkinIndents = False
+    Me.BLayoutControl1.Root = Me.LayoutControlGroup1
+    '
+    'UPanelGridHS
+    '
+    Me.UPanelGridHS.AktivnyRowGriduOID = New System.Guid("00000000-0000-0000-0000-000000000000")
+    Me.UPanelGridHS.BarBackgroundColor = System.Drawing.Color.Transparent
+    Me.UPanelGridHS.ChangeColumnsDict = Nothing
+    Me.UPanelGridHS.DataObjectType = Nothing
+    Me.UPanelGridHS.DataSource = Nothing
+    Me.UPanelGridHS.DataTypeCollection = Nothing
+    Me.UPanelGridHS.DC_Postfix = ""
+    Me.UPanelGridHS.ExportImport = False
+    Me.UPanelGridHS.filteringUIContext = Nothing
+    Me.UPanelGridHS.FormatColumnsDict = Nothing
+    Me.UPanelGridHS.GridID = Nothing
+    Me.UPanelGridHS.GridStatusBar = 0
+    Me.UPanelGridHS.IsLinqDatasource = False
+    Me.UPanelGridHS.jePrezeraciMod = False
+    Me.UPanelGridHS.KontrolovatChybneSumare = False
+    Me.UPanelGridHS.LinqIFSource = Nothing
+    resources.ApplyResources(Me.UPanelGridHS, "UPanelGridHS")
+    Me.UPanelGridHS.MaSumary = False
+    Me.UPanelGridHS.NahradnyTypPreTlacak = Nothing
+    Me.UPanelGridHS.Name = "UPanelGridHS"
+    Me.UPanelGridHS.NazovPracovnehoPrvku = Nothing
+    Me.UPanelGridHS.NechcemNacitavatPohlady = False
+    Me.UPanelGridHS.NechcemSpravuFiltrov = False
+    Me.UPanelGridHS.NedavatMesiacDoTextu = False
+    Me.UPanelGridHS.NotSaveRestore = False
+    Me.UPanelGridHS.oAplikaciaData = Nothing
+    Me.UPanelGridHS.oAplikaciaWin = Nothing
+    Me.UPanelGridHS.ObdobiePanelu = Nothing
+    Me.UPanelGridHS.Oid = ""
+    Me.UPanelGridHS.oStlpceHelper = Nothing
+    Me.UPanelGridHS.ParentPanel = Nothing
+    Me.UPanelGridHS.PivotForm = Nothing
+    Me.UPanelGridHS.PomObjectType = Nothing
+    Me.UPanelGridHS.PovolDragDropNaPaneli = False
+    Me.UPanelGridHS.PriamaTlac = False
+    Me.UPanelGridHS.QuickSearchEnabled = False
+    Me.UPanelGridHS.RiadkovaEditacia = False
+    Me.UPanelGridHS.RokVisible = False
+    Me.UPanelGridHS.SchovavatTooBar = False
+    Me.UPanelGridHS.SchovavatZalozku = False
+    Me.UPanelGridHS.SpravcaRozlozeni = Nothing
+    Me.UPanelGridHS.StlpcePostFix = Nothing
+    Me.UPanelGridHS.StlpcePostFixPivot = Nothing
+    Me.UPanelGridHS.Uow = Nothing
+    Me.UPanelGridHS.UseQuickSearch = True
+    Me.UPanelGridHS.ZakazKopia = False
+    Me.UPanelGridHS.ZobrazitBarNadpis = True
+    '
+    'LayoutControlGroup1
+    '
+    resources.ApplyResources(Me.LayoutControlGroup1, "LayoutControlGroup1")
+    Me.LayoutControlGroup1.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+    Me.LayoutControlGroup1.GroupBordersVisible = False
+    Me.LayoutControlGroup1.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
+    Me.LayoutControlGroup1.Name = "Root"
+    Me.LayoutControlGroup1.OptionsItemText.TextToControlDistance = 5
+    Me.LayoutControlGroup1.Size = New System.Drawing.Size(461, 321)
+    Me.LayoutControlGroup1.TextVisible = False
+    '
+    'LayoutControlItem1
+    '
+    Me.LayoutControlItem1.Control = Me.UPanelGridHS
+    resources.ApplyResources(Me.LayoutControlItem1, "LayoutControlItem1")
+    Me.LayoutControlItem1.Location = New System.Drawing.Point(0, 0)
+    Me.LayoutControlItem1.Name = "LayoutControlItem1"
+    Me.LayoutControlItem1.Size = New System.Drawing.Size(461, 321)
+    Me.LayoutControlItem1.TextSize = New System.Drawing.Size(0, 0)
+    Me.LayoutControlItem1.TextVisible = False
+    '
+    'GridDmvSadzba
+    '
+    resources.ApplyResources(Me, "$this")
+    Me.Controls.Add(Me.BLayoutControl1)
+    Me.Name = "GridDmvSadzba"
+    CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).EndInit()
+    Me.BLayoutControl1.ResumeLayout(False)
+    CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).EndInit()
+    CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).EndInit()
+    Me.ResumeLayout(False)
+
+  End Sub
+
+  Friend WithEvents BLayoutControl1 As bLayoutControl
+  Friend WithEvents LayoutControlGroup1 As bLayoutControlGroup
+  Friend WithEvents LayoutControlItem1 As bLayoutControlItem
+  Friend WithEvents UPanelGridHS As uPanelGrid
+End Class

@@ -1,0 +1,95 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class GridKomodita
+    Inherits ObneDor.Fw.Win.bXtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridKomodita))
+        Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
+        Me.UPanelGridKomodita = New ObneDor.Fw.Win.uPanelGrid()
+        Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
+        Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
+        CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit
+        Me.BLayoutControl1.SuspendLayout
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).BeginInit
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).BeginInit
+        Me.SuspendLayout
+        '
+        'BLayoutControl1
+        '
+        Me.BLayoutControl1.Controls.Add(Me.UPanelGridKomodita)
+        resources.ApplyResources(Me.BLayoutControl1, "BLayoutControl1")
+        Me.BLayoutControl1.Name = "BLayoutControl1"
+        Me.BLayoutControl1.OptionsFocus.AllowFocusGroups = false
+        Me.BLayoutControl1.OptionsView.UseSkinIndents = false
+        Me.BLayoutControl1.Root = Me.LayoutControlGroup1
+        '
+        'UPanelGridKomodita
+        '
+        Me.UPanelGridKomodita.AktivnyRowGriduOID = New System.Guid("00000000-0000-0000-0000-000000000000")
+        Me.UPanelGridKomodita.DataSource = Nothing
+        resources.ApplyResources(Me.UPanelGridKomodita, "UPanelGridKomodita")
+        Me.UPanelGridKomodita.Name = "UPanelGridKomodita"
+        Me.UPanelGridKomodita.NazovPracovnehoPrvku = Nothing
+        Me.UPanelGridKomodita.oAplikaciaData = Nothing
+        Me.UPanelGridKomodita.oAplikaciaWin = Nothing
+        Me.UPanelGridKomodita.PivotForm = Nothing
+        Me.UPanelGridKomodita.Uow = Nothing
+        '
+        'LayoutControlGroup1
+        '
+        resources.ApplyResources(Me.LayoutControlGroup1, "LayoutControlGroup1")
+        Me.LayoutControlGroup1.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[False]
+        Me.LayoutControlGroup1.GroupBordersVisible = false
+        Me.LayoutControlGroup1.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
+        Me.LayoutControlGroup1.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlGroup1.Name = "LayoutControlGroup1"
+        Me.LayoutControlGroup1.OptionsItemText.TextToControlDistance = 5
+        Me.LayoutControlGroup1.Size = New System.Drawing.Size(398, 207)
+        Me.LayoutControlGroup1.TextVisible = false
+        '
+        'LayoutControlItem1
+        '
+        Me.LayoutControlItem1.Control = Me.UPanelGridKomodita
+        resources.ApplyResources(Me.LayoutControlItem1, "LayoutControlItem1")
+        Me.LayoutControlItem1.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem1.Name = "LayoutControlItem1"
+        Me.LayoutControlItem1.Size = New System.Drawing.Size(398, 207)
+        Me.LayoutControlItem1.TextSize = New System.Drawing.Size(0, 0)
+        Me.LayoutControlItem1.TextToControlDistance = 0
+        Me.LayoutControlItem1.TextVisible = false
+        '
+        'GridKomodita
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.Controls.Add(Me.BLayoutControl1)
+        Me.Name = "GridKomodita"
+        CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).EndInit
+        Me.BLayoutControl1.ResumeLayout(false)
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).EndInit
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).EndInit
+        Me.ResumeLayout(false)
+
+End Sub
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents UPanelGridKomodita As ObneDor.Fw.Win.uPanelGrid
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+End Class

@@ -1,0 +1,33 @@
+Imports ObneDor.EcoSun.Data
+Imports ObneDor.Fw.Data
+Imports ObneDor.Fw.Tools
+Imports ObneDor.Fw.Win
+
+Public Class GridKonkurencia
+   Inherits bXtraForm
+
+#Region "INIT TU NIC NEMEN"
+   Public Sub New(ByVal lAplikaciaWin As AplikaciaWin)
+       MyBase.New(lAplikaciaWin)
+       InitializeComponent()
+   End Sub
+
+   Public Sub New(ByVal lAplikaciaWin As ObneDor.Fw.Win.AplikaciaWin, ByVal lGridFormParametre As GridFormParametre)
+       ' Chained first so the designer components exist before the parameters are applied.
+       Me.New(lAplikaciaWin)
+       Me.GridFormParam = lGridFormParametre
+       ' The parameters must not be Nothing, because their RezimFormu is read here.
+       RezimFormu = Me.GridFormParam.RezimFormu
+   End Sub
+#End Region
+
+#Region "FORM LOAD Tuto naplníme Grid"
+   Private Sub GridPorucha_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+       Dim lUoW As New UnitOfWorkEcoSun(AplikaciaData)
+       Dim lISCS As New XPServerCollectionSourceSun(lUoW, GetType(tKonkurencia))
+       ' A chosen row opens in EditKonkurencia.
+       UPanelGridKonkurencia.InitAsParent(lISCS, GetType(EditKonkurencia), AplikaciaWin, False, False)
+   End Sub
+#End Region
+
+End Class

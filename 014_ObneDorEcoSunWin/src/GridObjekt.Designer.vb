@@ -1,0 +1,128 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class GridObjekt
+    Inherits ObneDor.Fw.Win.bXtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridObjekt))
+        Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
+        Me.UPanelGridZasah = New ObneDor.Fw.Win.uPanelGrid()
+        Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
+        Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
+        CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BLayoutControl1.SuspendLayout()
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BLayoutControl1
+        '
+        Me.BLayoutControl1.Controls.Add(Me.UPanelGridZasah)
+        resources.ApplyResources(Me.BLayoutControl1, "BLayoutControl1")
+        Me.BLayoutControl1.Name = "BLayoutControl1"
+        Me.BLayoutControl1.OptionsFocus.AllowFocusGroups = False
+        Me.BLayoutControl1.OptionsView.UseSkinIndents = False
+        Me.BLayoutControl1.Root = Me.LayoutControlGroup1
+        '
+        'UPanelGridZasah
+        '
+        Me.UPanelGridZasah.AktivnyRowGriduOID = New System.Guid("00000000-0000-0000-0000-000000000000")
+        Me.UPanelGridZasah.BarBackgroundColor = System.Drawing.Color.Transparent
+        Me.UPanelGridZasah.ChangeColumnsDict = Nothing
+        Me.UPanelGridZasah.DataObjectType = Nothing
+        Me.UPanelGridZasah.DataSource = Nothing
+        Me.UPanelGridZasah.DataTypeCollection = Nothing
+        Me.UPanelGridZasah.DC_Postfix = ""
+        Me.UPanelGridZasah.filteringUIContext = Nothing
+        Me.UPanelGridZasah.FormatColumnsDict = Nothing
+        Me.UPanelGridZasah.GridID = Nothing
+        Me.UPanelGridZasah.GridStatusBar = CType(0, Byte)
+        Me.UPanelGridZasah.IsLinqDatasource = False
+        Me.UPanelGridZasah.jePrezeraciMod = False
+        Me.UPanelGridZasah.LinqIFSource = Nothing
+        resources.ApplyResources(Me.UPanelGridZasah, "UPanelGridZasah")
+        Me.UPanelGridZasah.MaSumary = False
+        Me.UPanelGridZasah.NahradnyTypPreTlacak = Nothing
+        Me.UPanelGridZasah.Name = "UPanelGridZasah"
+        Me.UPanelGridZasah.NazovPracovnehoPrvku = Nothing
+        Me.UPanelGridZasah.NechcemNacitavatPohlady = False
+        Me.UPanelGridZasah.NechcemSpravuFiltrov = False
+        Me.UPanelGridZasah.NedavatMesiacDoTextu = False
+        Me.UPanelGridZasah.NotSaveRestore = False
+        Me.UPanelGridZasah.oAplikaciaData = Nothing
+        Me.UPanelGridZasah.oAplikaciaWin = Nothing
+        Me.UPanelGridZasah.ObdobiePanelu = Nothing
+        Me.UPanelGridZasah.Oid = ""
+        Me.UPanelGridZasah.oStlpceHelper = Nothing
+        Me.UPanelGridZasah.ParentPanel = Nothing
+        Me.UPanelGridZasah.PivotForm = Nothing
+        Me.UPanelGridZasah.PomObjectType = Nothing
+        Me.UPanelGridZasah.PovolDragDropNaPaneli = False
+        Me.UPanelGridZasah.PriamaTlac = False
+        Me.UPanelGridZasah.QuickSearchEnabled = False
+        Me.UPanelGridZasah.RiadkovaEditacia = False
+        Me.UPanelGridZasah.RokVisible = False
+        Me.UPanelGridZasah.SchovavatTooBar = False
+        Me.UPanelGridZasah.SchovavatZalozku = False
+        Me.UPanelGridZasah.SpravcaRozlozeni = Nothing
+        Me.UPanelGridZasah.StlpcePostFix = Nothing
+        Me.UPanelGridZasah.StlpcePostFixPivot = Nothing
+        Me.UPanelGridZasah.Uow = Nothing
+        Me.UPanelGridZasah.UseQuickSearch = True
+        Me.UPanelGridZasah.ZakazKopia = False
+        Me.UPanelGridZasah.ZobrazitBarNadpis = True
+        '
+        'LayoutControlGroup1
+        '
+        resources.ApplyResources(Me.LayoutControlGroup1, "LayoutControlGroup1")
+        Me.LayoutControlGroup1.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+        Me.LayoutControlGroup1.GroupBordersVisible = False
+        Me.LayoutControlGroup1.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
+        Me.LayoutControlGroup1.Name = "LayoutControlGroup1"
+        Me.LayoutControlGroup1.OptionsItemText.TextToControlDistance = 5
+        Me.LayoutControlGroup1.Size = New System.Drawing.Size(398, 207)
+        Me.LayoutControlGroup1.TextVisible = False
+        '
+        'LayoutControlItem1
+        '
+        Me.LayoutControlItem1.Control = Me.UPanelGridZasah
+        resources.ApplyResources(Me.LayoutControlItem1, "LayoutControlItem1")
+        Me.LayoutControlItem1.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem1.Name = "LayoutControlItem1"
+        Me.LayoutControlItem1.Size = New System.Drawing.Size(398, 207)
+        Me.LayoutControlItem1.TextSize = New System.Drawing.Size(0, 0)
+        Me.LayoutControlItem1.TextVisible = False
+        '
+        'GridObjekt
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.Controls.Add(Me.BLayoutControl1)
+        Me.Name = "GridObjekt"
+        CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.BLayoutControl1.ResumeLayout(False)
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents UPanelGridZasah As ObneDor.Fw.Win.uPanelGrid
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+End Class

@@ -1,0 +1,5 @@
+Partial Class GridPostaDosla
+    Inherits GridPosta
+
+
+End Class

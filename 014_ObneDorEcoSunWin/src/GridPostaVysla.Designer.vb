@@ -1,0 +1,5 @@
+Partial Class GridPostaVysla
+    Inherits GridPosta
+
+
+End Class

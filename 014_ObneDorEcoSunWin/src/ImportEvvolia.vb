@@ -1,0 +1,5 @@
+''' <summary>
+''' Declares no members, so it adds nothing beyond Object.
+''' </summary>
+Public Class ImportEvvolia
+End Class

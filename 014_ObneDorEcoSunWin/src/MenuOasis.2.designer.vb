@@ -1,0 +1,4 @@
+Partial Class MenuOasis
+    Inherits ObneDor.Fw.Win.MenuMain
+
+End Class

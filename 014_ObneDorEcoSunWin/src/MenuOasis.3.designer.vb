@@ -1,0 +1,4 @@
+Partial Class MenuOasis
+  Inherits Fw.Win.MenuMain
+
+End Class

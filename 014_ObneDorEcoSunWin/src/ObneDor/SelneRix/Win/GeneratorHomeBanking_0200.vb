@@ -1,0 +1,24 @@
+Imports ObneDor.EcoSun.Win
+Imports ObneDor.SelneRix.Data
+
+Namespace Global.ObneDor.SelneRix.Win
+Public Class GeneratorHomeBanking_0200
+    Inherits GeneratorHomeBankingBase
+
+    Public Sub New(ByVal lPrikazHB As PrikazHB)
+        MyBase.New(lPrikazHB)
+    End Sub
+    ''' <summary>
+    ''' Only pol_0200 sets the template; any other type leaves oreportName and InyTypReportu
+    ''' unchanged.
+    ''' </summary>
+    Public Overrides Sub VyberReport(ByVal ltypHB As tCisHomeBank)
+        Select Case oPrikazHB.otypHB.XTypFRX.IdTypeHB
+            Case eTypyHomeBank.pol_0200
+                InyTypReportu = 0
+                oreportName = "PrikUhr_0200"
+        End Select
+    End Sub
+
+End Class
+End Namespace

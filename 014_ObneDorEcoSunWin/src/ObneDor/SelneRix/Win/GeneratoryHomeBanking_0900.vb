@@ -1,0 +1,26 @@
+Imports ObneDor.EcoSun.Win
+Imports ObneDor.SelneRix.Data
+
+Namespace Global.ObneDor.SelneRix.Win
+Public Class GeneratoryHomeBanking_0900
+    Inherits GeneratorHomeBankingBase
+
+    Public Sub New(ByVal lPrikazHB As PrikazHB)
+        MyBase.New(lPrikazHB)
+    End Sub
+
+
+    ''' <summary>
+    ''' The 1100 type also prints with the 0900 template here; other types leave oreportName
+    ''' unchanged.
+    ''' </summary>
+    Public Overrides Sub VyberReport(ByVal ltypHB As tCisHomeBank)
+        Select Case oPrikazHB.otypHB.XTypFRX.IdTypeHB
+            Case eTypyHomeBank.pol_0900, eTypyHomeBank.pol_1100
+                InyTypReportu = 0
+                oreportName = "PrikUhr_0900"
+        End Select
+    End Sub
+
+End Class
+End Namespace

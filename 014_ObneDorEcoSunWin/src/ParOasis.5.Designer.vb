@@ -1,0 +1,5 @@
+Partial Class parOasis
+    Inherits ObneDor.EcoSun.Win._parEcoSun
+
+
+End Class

@@ -1,0 +1,50 @@
+Partial Class TlacakForm
+    Inherits bXtraFormEcoSun
+
+    Friend WithEvents TreeListVsetky As bTreeListSimpleParametre
+    Friend WithEvents LayoutControlParametre As Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As Fw.Win.bLayoutControlGroup
+    Public WithEvents cmdZrusit As Fw.Win.bSimpleButton
+    Public WithEvents cmdTlacimTlacakom As Fw.Win.bSimpleButton
+    Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
+    Friend WithEvents TreeListAktualne As bTreeListSimpleParametre
+    Friend WithEvents GroupTreeListy As Global.DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents GroupVsetky As Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem1 As Fw.Win.bLayoutControlItem
+    Friend WithEvents GroupAktualne As Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem2 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemTlac As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemKoniec As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents SimpleLabelItemNadpis As Global.DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents LabelZostava As Global.DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BSimpleButtonDesigner As Global.DevExpress.XtraEditors.DropDownButton
+    Friend WithEvents LayoutControlItem7 As Fw.Win.bLayoutControlItem
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Public WithEvents LayoutControlItemNahlad As Fw.Win.bLayoutControlItem
+    Public WithEvents cmdNahlad As Fw.Win.bSimpleButton
+    Friend WithEvents GroupOblubene As Fw.Win.bLayoutControlGroup
+    Friend WithEvents TreeListOblubene As bTreeListSimpleParametre
+    Friend WithEvents LayoutControlItem6 As Fw.Win.bLayoutControlItem
+    Friend WithEvents PopupMenuVsetky As Global.DevExpress.XtraBars.PopupMenu
+    Friend WithEvents PopupMenuOblubene As Global.DevExpress.XtraBars.PopupMenu
+    Friend WithEvents BarManager1 As Global.DevExpress.XtraBars.BarManager
+    Friend WithEvents barDockControlTop As Global.DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As Global.DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As Global.DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As Global.DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarBtnPridatDoOblubenych As Global.DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarBtnOdstranit As Global.DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarBtnPremenovatSkupinu As Global.DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarBtnNovaSkupina As Global.DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarBtnObnovit As Global.DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SplitterItem1 As Fw.Win.bSplitterItem
+    Friend WithEvents GroupNastavenia As Global.DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents LCZgridu As Fw.Win.bXtraTabPage
+    Friend WithEvents LCVlastne As Fw.Win.bXtraTabPage
+    Friend WithEvents LCGroupParamTlace As Fw.Win.bXtraTabPage
+    Friend WithEvents LCNastavenia As Fw.Win.bXtraTabPage
+    Friend WithEvents LayoutControlItem8 As Fw.Win.bLayoutControlItem
+    Friend WithEvents DropDownButtonExport As Global.DevExpress.XtraEditors.DropDownButton
+    Friend WithEvents BSimpleButtonVyberTlace As Fw.Win.bSimpleButton
+End Class

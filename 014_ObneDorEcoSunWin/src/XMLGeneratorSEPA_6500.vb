@@ -1,0 +1,19 @@
+''' <summary>
+''' Header and items come straight from ver001_001_03. Add any bank-specific XML after the MyBase
+''' calls.
+''' </summary>
+Public Class XMLGeneratorSEPA_6500
+    Inherits XMLGeneratorSEPA_ver001_001_03
+
+    Public Sub New(ByVal lPrikazHB As PrikazHB)
+        MyBase.New(lPrikazHB)
+    End Sub
+
+    Public Overrides Sub VytvorHlavickuXML(ByVal lXml As ObneDor.Fw.Win.XMLHelper)
+        MyBase.VytvorHlavickuXML(lXml)
+    End Sub
+
+    Public Overrides Sub VytvorPolozkyXML(ByVal lXml As ObneDor.Fw.Win.XMLHelper)
+        MyBase.VytvorPolozkyXML(lXml)
+    End Sub
+End Class

@@ -1,0 +1,21 @@
+''' <summary>
+''' Header and items come unchanged from ver001_001_03. Put bank-specific XML changes in these
+''' overrides.
+''' </summary>
+Public Class XMLGeneratorSEPA_7300
+    Inherits XMLGeneratorSEPA_ver001_001_03
+
+    Public Sub New(ByVal lPrikazHB As PrikazHB)
+        MyBase.New(lPrikazHB)
+    End Sub
+
+    Public Overrides Sub VytvorHlavickuXML(ByVal lXml As ObneDor.Fw.Win.XMLHelper)
+        MyBase.VytvorHlavickuXML(lXml)
+    End Sub
+
+    Public Overrides Sub VytvorPolozkyXML(ByVal lXml As ObneDor.Fw.Win.XMLHelper)
+        MyBase.VytvorPolozkyXML(lXml)
+    End Sub
+
+
+End Class

@@ -1,0 +1,20 @@
+''' <summary>
+''' Output is identical to ver001_001_03. The overrides only forward to the base.
+''' </summary>
+Public Class XMLGeneratorSEPA_8100
+    Inherits XMLGeneratorSEPA_ver001_001_03
+
+    Public Sub New(ByVal lPrikazHB As PrikazHB)
+        MyBase.New(lPrikazHB)
+    End Sub
+
+    Public Overrides Sub VytvorHlavickuXML(ByVal lXml As ObneDor.Fw.Win.XMLHelper)
+        MyBase.VytvorHlavickuXML(lXml)
+    End Sub
+
+    Public Overrides Sub VytvorPolozkyXML(ByVal lXml As ObneDor.Fw.Win.XMLHelper)
+        MyBase.VytvorPolozkyXML(lXml)
+    End Sub
+
+
+End Class

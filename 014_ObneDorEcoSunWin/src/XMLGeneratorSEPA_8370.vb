@@ -1,0 +1,19 @@
+''' <summary>
+''' Uses the ver001_001_03 header and items as they are, with no bank-specific changes.
+''' </summary>
+Public Class XMLGeneratorSEPA_8370
+    Inherits XMLGeneratorSEPA_ver001_001_03
+
+    Public Sub New(ByVal lPrikazHB As PrikazHB)
+        MyBase.New(lPrikazHB)
+    End Sub
+
+    Public Overrides Sub VytvorHlavickuXML(ByVal lXml As ObneDor.Fw.Win.XMLHelper)
+        MyBase.VytvorHlavickuXML(lXml)
+    End Sub
+
+    Public Overrides Sub VytvorPolozkyXML(ByVal lXml As ObneDor.Fw.Win.XMLHelper)
+        MyBase.VytvorPolozkyXML(lXml)
+    End Sub
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class parCrmXapi
+    Inherits ObneDor.EcoSun.Win._parEcoSun
+
+End Class

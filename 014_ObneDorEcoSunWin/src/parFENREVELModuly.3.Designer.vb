@@ -1,0 +1,4 @@
+Partial Class parFENREVELModuly
+    Inherits ObneDor.EcoSun.Win._parEcoSun
+
+End Class

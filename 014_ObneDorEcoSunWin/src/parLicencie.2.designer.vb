@@ -1,0 +1,56 @@
+Partial Class parLicencie
+    Inherits _parEcoSun
+
+    Friend WithEvents chkFENREVELDemo As Fw.Win.bCheckEdit
+    Friend WithEvents ComboBoxFENREVELTyp As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents ComboBoxFENREVELLic As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents chkGrFENREVEL As Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem24 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem25 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem26 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem27 As Fw.Win.bLayoutControlItem
+    Friend WithEvents chkJUDemo As Fw.Win.bCheckEdit
+    Friend WithEvents ComboBoxJUTyp As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents ComboBoxJULic As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents chkGrJU As Fw.Win.bCheckEdit
+    Friend WithEvents chkPUDemo As Fw.Win.bCheckEdit
+    Friend WithEvents ComboBoxPUTyp As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents ComboBoxPULic As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents chkGrPU As Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem28 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem29 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem30 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem31 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem32 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem33 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem34 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem35 As Fw.Win.bLayoutControlItem
+    Friend WithEvents chkProDemo As Fw.Win.bCheckEdit
+    Friend WithEvents ComboBoxPROTyp As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents ComboBoxPROLic As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents chkGrPRO As Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem19 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem20 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem22 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem23 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BSimpleButtonPro As Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem36 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BSimpleButtonCRM As Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonVTZ As Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonESC As Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonPAM As Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonSHOP As Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem37 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem38 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem39 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem40 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem41 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BSimpleButtonFENREVEL As Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonPU As Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonJU As Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem43 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem44 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem45 As Fw.Win.bLayoutControlItem
+    Friend WithEvents TextEditIcoVlastnik As Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem42 As Fw.Win.bLayoutControlItem
+End Class

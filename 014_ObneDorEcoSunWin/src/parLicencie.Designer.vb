@@ -1,0 +1,55 @@
+Partial Class parLicencie
+    Inherits _parEcoSun
+
+    Friend WithEvents BLayoutControl1 As Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents chkGrCRM As Fw.Win.bCheckEdit
+    Friend WithEvents ComboBoxCRMLic As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents ComboBoxESCLic As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents ComboBoxVTZLic As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents chkGrESC As Fw.Win.bCheckEdit
+    Friend WithEvents chkGrVTZ As Fw.Win.bCheckEdit
+    Friend WithEvents ComboBoxCRMTyp As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents ComboBoxPAmLic As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents chkGrPAM As Fw.Win.bCheckEdit
+    Friend WithEvents EmptySpaceItem7 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents ComboBoxVTZTyp As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem17 As Fw.Win.bLayoutControlItem
+    Friend WithEvents chkPamDemo As Fw.Win.bCheckEdit
+    Friend WithEvents chkEscDemo As Fw.Win.bCheckEdit
+    Friend WithEvents chkVtzDemo As Fw.Win.bCheckEdit
+    Friend WithEvents chkCrmDemo As Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem21 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BSimpleButton2 As Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem1 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BSimpleButton1 As Fw.Win.bSimpleButton
+    Friend WithEvents EmptySpaceItem3 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents BLinkLabelOrga As Fw.Win.bLinkLabel
+    Friend WithEvents BMemoEdit1 As Fw.Win.bMemoEdit
+    Friend WithEvents LayoutControlItem10 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem12 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem9 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemVtzDemo As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemCRMDemo As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemEscDemo As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItemPamDemo As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem8 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem4 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem18 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem3 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem7 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem8 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem16 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem4 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem6 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem5 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem2 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents chkSHOPDemo As Fw.Win.bCheckEdit
+    Friend WithEvents ComboBoxSHOPLic As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents chkGrShop As Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem13 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem14 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem2 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem15 As Fw.Win.bLayoutControlItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class parLicencieN
+    Inherits _parEcoSun
+
+    Friend WithEvents BLayoutControl1 As Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents chkGrCRM As Fw.Win.bCheckEdit
+    Friend WithEvents chkGrESC As Fw.Win.bCheckEdit
+    Friend WithEvents chkGrVTZ As Fw.Win.bCheckEdit
+    Friend WithEvents chkGrPAM As Fw.Win.bCheckEdit
+    Friend WithEvents EmptySpaceItem7 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents chkPamDemo As Fw.Win.bCheckEdit
+    Friend WithEvents chkEscDemo As Fw.Win.bCheckEdit
+    Friend WithEvents chkVtzDemo As Fw.Win.bCheckEdit
+    Friend WithEvents chkCrmDemo As Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem21 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BSimpleButton1 As Fw.Win.bSimpleButton
+    Friend WithEvents BLinkLabelOrga As Fw.Win.bLinkLabel
+    Friend WithEvents LayoutControlItem10 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem9 As Fw.Win.bLayoutControlItem
+    Friend WithEvents layVTZdemo As Fw.Win.bLayoutControlItem
+    Friend WithEvents layCRMdemo As Fw.Win.bLayoutControlItem
+    Friend WithEvents layESCdemo As Fw.Win.bLayoutControlItem
+    Friend WithEvents layPamDemo As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem4 As Fw.Win.bLayoutControlItem
+    Friend WithEvents layESC As Fw.Win.bLayoutControlItem
+    Friend WithEvents layVTZ As Fw.Win.bLayoutControlItem
+    Friend WithEvents layCRM As Fw.Win.bLayoutControlItem
+    Friend WithEvents chkSHOPDemo As Fw.Win.bCheckEdit
+    Friend WithEvents chkGrShop As Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem13 As Fw.Win.bLayoutControlItem
+    Friend WithEvents layShopDemo As Fw.Win.bLayoutControlItem
+    Friend WithEvents chkFENREVELDemo As Fw.Win.bCheckEdit
+    Friend WithEvents chkGrFENREVEL As Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem24 As Fw.Win.bLayoutControlItem
+    Friend WithEvents layFENREVELDemo As Fw.Win.bLayoutControlItem
+    Friend WithEvents chkJUDemo As Fw.Win.bCheckEdit
+    Friend WithEvents chkGrJU As Fw.Win.bCheckEdit
+    Friend WithEvents chkPUDemo As Fw.Win.bCheckEdit
+    Friend WithEvents chkGrPU As Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem28 As Fw.Win.bLayoutControlItem
+    Friend WithEvents layPuDemo As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem32 As Fw.Win.bLayoutControlItem
+    Friend WithEvents layJuDemo As Fw.Win.bLayoutControlItem
+    Friend WithEvents chkProDemo As Fw.Win.bCheckEdit
+    Friend WithEvents chkGrPRO As Fw.Win.bCheckEdit
+    Friend WithEvents layPRO As Fw.Win.bLayoutControlItem
+    Friend WithEvents layPROdemo As Fw.Win.bLayoutControlItem
+    Friend WithEvents BSimpleButtonPro As Fw.Win.bSimpleButton
+    Friend WithEvents layPROpar As Fw.Win.bLayoutControlItem
+    Friend WithEvents BSimpleButtonCRM As Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonVTZ As Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonESC As Fw.Win.bSimpleButton
+End Class

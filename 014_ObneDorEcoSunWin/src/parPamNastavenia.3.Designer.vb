@@ -1,0 +1,5 @@
+Imports ObneDor.Fw.Win
+Partial Class parPamNastavenia
+    Inherits ObneDor.EcoSun.Win._parEcoSun
+
+End Class

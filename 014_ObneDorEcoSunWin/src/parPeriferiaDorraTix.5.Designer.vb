@@ -1,0 +1,4 @@
+Partial Class parPeriferiaDorraTix
+    Inherits ObneDor.EcoSun.Win._parEcoSun
+
+End Class

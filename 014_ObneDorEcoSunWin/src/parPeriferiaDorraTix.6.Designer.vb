@@ -1,0 +1,6 @@
+Imports ObneDor.Fw.Win
+
+Partial Class parPeriferiaDorraTix
+    Inherits _parEcoSun
+
+End Class

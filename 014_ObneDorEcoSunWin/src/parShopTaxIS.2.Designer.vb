@@ -1,0 +1,55 @@
+Partial Class parShopTaxIS
+    Inherits _parEcoSun
+
+    Friend WithEvents btnVypnutRas As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents layVypnutRas As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents btnJeRasZapnuty As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents layJeRasZapnuty As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents btnNainstalovatRas As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents layNainstalovatRas As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BEmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BCheckEditZapnutPlatbyQrKod As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents layZapnutPlatbyQrKod As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BSpinEditKverkomTimeout As ObneDor.Fw.Win.bSpinEdit
+    Friend WithEvents layKverkomTimeout As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditKverkomNazovUctu As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditKverkomIban As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents layKverkomIban As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents layKverkomNazovUctu As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BEmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents SimpleLabelItem1 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BEmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BLookUpEditKverkomTypOverenia As ObneDor.Fw.Win.bLookUpEdit
+    Friend WithEvents layKverkomTypOverenia As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BEmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BTextEditKverkomLog As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents layKverkomLog As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditKverkomVystup As ObneDor.Fw.Win.bLookUpEdit
+    Friend WithEvents layKverkomVystup As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditKverkomVerziaPlatby As ObneDor.Fw.Win.bLookUpEdit
+    Friend WithEvents layKverkomVerziaPlatby As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BEmptySpaceItem6 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem7 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem9 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem13 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem14 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents btnVlozitNastaveniaDoRasConfigu As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents layKverkomVlozitNastaveniaDoRasConfigu As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BEmptySpaceItem15 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem16 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem17 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem18 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem19 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BCheckEditKverkomNaVerziuPlatbySaPytatPriUzatvaraniBlocku As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents layKverkomNaVerziuPlatbySaPytatPriUzatvaraniBlocku As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditKverkomBankyVerzia2p0 As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditKverkomBankyVerzia1p3 As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents layKverkomBankyVerzia1p3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents layKverkomBankyVerzia2p0 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents SimpleLabelItemPayMeLinkDesc As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItemPayMeLink As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BCheckEditDetailneLogovanie As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents layDetailneLogovanie As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditKverkomOveritPrijatieAjPriUzatvoreni As ObneDor.Fw.Win.bCheckEdit
+End Class

@@ -1,0 +1,102 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class uPanelGridDruhSkoleniaOsoba
+    Inherits ObneDor.Fw.Win.uPanelGrid
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(uPanelGridDruhSkoleniaOsoba))
+        Me.BarActions = New DevExpress.XtraBars.Bar()
+        Me.BarButtonItemAktualizovat = New DevExpress.XtraBars.BarButtonItem()
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BarManagerGrid
+        '
+        Me.BarManagerGrid.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.BarActions})
+        Me.BarManagerGrid.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonItemAktualizovat})
+        Me.BarManagerGrid.MaxItemId = 51
+        '
+        'BarHlavny
+        '
+        Me.BarHlavny.OptionsBar.AllowQuickCustomization = False
+        Me.BarHlavny.OptionsBar.DisableClose = True
+        Me.BarHlavny.OptionsBar.DisableCustomization = True
+        Me.BarHlavny.OptionsBar.DrawDragBorder = False
+        Me.BarHlavny.OptionsBar.UseWholeRow = True
+        '
+        'BarStatic
+        '
+        Me.BarStatic.OptionsBar.AllowQuickCustomization = False
+        Me.BarStatic.OptionsBar.DrawDragBorder = False
+        Me.BarStatic.OptionsBar.UseWholeRow = True
+        '
+        'GridControl
+        '
+        Me.GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip = CType(resources.GetObject("GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip"), DevExpress.Utils.DefaultBoolean)
+        Me.GridControl.EmbeddedNavigator.Anchor = CType(resources.GetObject("GridControl.EmbeddedNavigator.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.GridControl.EmbeddedNavigator.BackgroundImageLayout = CType(resources.GetObject("GridControl.EmbeddedNavigator.BackgroundImageLayout"), System.Windows.Forms.ImageLayout)
+        Me.GridControl.EmbeddedNavigator.ImeMode = CType(resources.GetObject("GridControl.EmbeddedNavigator.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.GridControl.EmbeddedNavigator.TextLocation = CType(resources.GetObject("GridControl.EmbeddedNavigator.TextLocation"), DevExpress.XtraEditors.NavigatorButtonsTextLocation)
+        Me.GridControl.EmbeddedNavigator.ToolTipIconType = CType(resources.GetObject("GridControl.EmbeddedNavigator.ToolTipIconType"), DevExpress.Utils.ToolTipIconType)
+        '
+        'GridView
+        '
+        Me.GridView.OptionsHint.ShowCellHints = False
+        Me.GridView.OptionsHint.ShowFooterHints = False
+        Me.GridView.OptionsView.ShowGroupPanel = False
+        '
+        'BarActions
+        '
+        Me.BarActions.BarName = "Custom 6"
+        Me.BarActions.DockCol = 1
+        Me.BarActions.DockRow = 1
+        Me.BarActions.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.BarActions.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemAktualizovat)})
+        Me.BarActions.Offset = 157
+        resources.ApplyResources(Me.BarActions, "BarActions")
+        Me.BarActions.Visible = False
+        '
+        'BarButtonItemAktualizovat
+        '
+        resources.ApplyResources(Me.BarButtonItemAktualizovat, "BarButtonItemAktualizovat")
+        Me.BarButtonItemAktualizovat.Glyph = My.Resources.Resources.Execute
+        Me.BarButtonItemAktualizovat.Id = 50
+        Me.BarButtonItemAktualizovat.Name = "BarButtonItemAktualizovat"
+        Me.BarButtonItemAktualizovat.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'uPanelGridDruhSkoleniaOsoba
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.Name = "uPanelGridDruhSkoleniaOsoba"
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents BarActions As DevExpress.XtraBars.Bar
+    Friend WithEvents BarButtonItemAktualizovat As DevExpress.XtraBars.BarButtonItem
+End Class

@@ -1,0 +1,49 @@
+Partial Class uPanelGridSaldo
+    Inherits ObneDor.Fw.Win.uPanelGrid
+
+    Friend WithEvents BarButtonItemAktUhr As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemUhrada As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemUkPredp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemUkazDoklad As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemAktPoslane As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarVyber As DevExpress.XtraBars.Bar
+    Public WithEvents BarEditItemTypNorritec As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemComboBoxTypNorritec As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BarEditItemUhradene As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemComboBoxUhradene As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BarEditItemMena As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemComboBoxMena As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BarButtonItemOpravNeviaz As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents BarStaticItemVyber As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarEditItemPV As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCheckEditPV As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents BarEditItemCiastka As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCheckEditCiastka As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents BarEditItemOrg As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCheckEditOrg As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents BarEditItemVS As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCheckEditVS As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents BarHeaderItem3 As DevExpress.XtraBars.BarHeaderItem
+    Friend WithEvents BarEditItemRozdel As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCheckEditRozdel As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents RepositoryItemCheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents BarButtonItemUpomienky As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarHeaderItem1 As DevExpress.XtraBars.BarHeaderItem
+    Friend WithEvents BarButtonItemFinstat As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemSaldoOrg As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemZobrazitOrg As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemDuplicityOznac As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItemChybneCisloDokladu As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarButtonItemChybneCisloDokladuOznac As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemChybneCisloDokladuData As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemVymazOznac As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemEditUprav As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemOznacenieFAPFA As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemOznacitTerminal As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemKDatumu As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonPenalizacnaFaktura As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemUhradaHotovostna As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemKontrolaPlatidielVociUhradam As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
+End Class

@@ -1,0 +1,36 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class uPanelListViewUcastnici
+    Inherits ObneDor.Fw.Win.uPanelListView
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        CType(Me.ButtonEditLv.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BBarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'uPanelListViewUcastnici
+        '
+        Me.Name = "uPanelListViewUcastnici"
+        Me.NoPlusMinusButton = True
+        CType(Me.ButtonEditLv.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BBarManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

@@ -1,0 +1,123 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class uPanelTreeKategoriePripadu
+    Inherits ObneDor.Fw.Win.uPanelFreeTree
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
+        Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
+        Me.BTreeList1 = New ObneDor.Fw.Win.bTreeList()
+        Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
+        CType(Me.BBarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BLayoutControl1.SuspendLayout()
+        CType(Me.Root, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BTreeList1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Bar2
+        '
+        Me.Bar2.OptionsBar.AllowQuickCustomization = False
+        Me.Bar2.OptionsBar.DisableClose = True
+        Me.Bar2.OptionsBar.DisableCustomization = True
+        Me.Bar2.OptionsBar.DrawDragBorder = False
+        Me.Bar2.OptionsBar.UseWholeRow = True
+        '
+        'Bar3
+        '
+        Me.Bar3.OptionsBar.AllowQuickCustomization = False
+        Me.Bar3.OptionsBar.DrawDragBorder = False
+        Me.Bar3.OptionsBar.UseWholeRow = True
+        '
+        'BLayoutControl1
+        '
+        Me.BLayoutControl1.Controls.Add(Me.BTreeList1)
+        Me.BLayoutControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.BLayoutControl1.Location = New System.Drawing.Point(0, 31)
+        Me.BLayoutControl1.Name = "BLayoutControl1"
+        Me.BLayoutControl1.OptionsFocus.AllowFocusGroups = False
+        Me.BLayoutControl1.OptionsPrint.AppearanceGroupCaption.BackColor = System.Drawing.Color.LightGray
+        Me.BLayoutControl1.OptionsPrint.AppearanceGroupCaption.Font = New System.Drawing.Font("Tahoma", 10.25!)
+        Me.BLayoutControl1.OptionsPrint.AppearanceGroupCaption.Options.UseBackColor = True
+        Me.BLayoutControl1.OptionsPrint.AppearanceGroupCaption.Options.UseFont = True
+        Me.BLayoutControl1.OptionsPrint.AppearanceGroupCaption.Options.UseTextOptions = True
+        Me.BLayoutControl1.OptionsPrint.AppearanceGroupCaption.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.BLayoutControl1.OptionsPrint.AppearanceGroupCaption.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Center
+        Me.BLayoutControl1.OptionsPrint.AppearanceItemCaption.Options.UseTextOptions = True
+        Me.BLayoutControl1.OptionsPrint.AppearanceItemCaption.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.BLayoutControl1.OptionsPrint.AppearanceItemCaption.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Center
+        Me.BLayoutControl1.OptionsView.UseSkinIndents = False
+        Me.BLayoutControl1.Root = Me.Root
+        Me.BLayoutControl1.Size = New System.Drawing.Size(800, 546)
+        Me.BLayoutControl1.TabIndex = 4
+        Me.BLayoutControl1.Text = "BLayoutControl1"
+        '
+        'Root
+        '
+        Me.Root.CustomizationFormText = "Root"
+        Me.Root.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[False]
+        Me.Root.GroupBordersVisible = False
+        Me.Root.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
+        Me.Root.Location = New System.Drawing.Point(0, 0)
+        Me.Root.Name = "Root"
+        Me.Root.OptionsItemText.TextToControlDistance = 5
+        Me.Root.Size = New System.Drawing.Size(800, 546)
+        Me.Root.Text = "Root"
+        Me.Root.TextVisible = False
+        '
+        'BTreeList1
+        '
+        Me.BTreeList1.Location = New System.Drawing.Point(5, 5)
+        Me.BTreeList1.Name = "BTreeList1"
+        Me.BTreeList1.Size = New System.Drawing.Size(790, 536)
+        Me.BTreeList1.TabIndex = 4
+        '
+        'LayoutControlItem1
+        '
+        Me.LayoutControlItem1.Control = Me.BTreeList1
+        Me.LayoutControlItem1.CustomizationFormText = "LayoutControlItem1"
+        Me.LayoutControlItem1.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem1.Name = "LayoutControlItem1"
+        Me.LayoutControlItem1.Size = New System.Drawing.Size(800, 546)
+        Me.LayoutControlItem1.Text = "LayoutControlItem1"
+        Me.LayoutControlItem1.TextSize = New System.Drawing.Size(0, 0)
+        Me.LayoutControlItem1.TextVisible = False
+        '
+        'uPanelTreeKategoriePripadu
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.Controls.Add(Me.BLayoutControl1)
+        Me.Name = "uPanelTreeKategoriePripadu"
+        Me.Size = New System.Drawing.Size(800, 600)
+        Me.Controls.SetChildIndex(Me.BLayoutControl1, 0)
+        CType(Me.BBarManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.BLayoutControl1.ResumeLayout(False)
+        CType(Me.Root, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BTreeList1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents BTreeList1 As ObneDor.Fw.Win.bTreeList
+    Friend WithEvents Root As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+End Class

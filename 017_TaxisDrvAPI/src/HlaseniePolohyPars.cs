@@ -1,0 +1,15 @@
+namespace TaxisDrvAPI
+{
+    using System;
+
+    public class HlaseniePolohyPars
+    {
+        public HlaseniePolohyPars()
+        {
+        }
+
+        internal HlaseniePolohyPars(String xml)
+        {
+        }
+    }
+}

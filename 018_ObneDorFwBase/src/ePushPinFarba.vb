@@ -1,0 +1,11 @@
+Public Enum ePushPinFarba
+    ''' <summary>
+    ''' Bracketed because Default is a Visual Basic keyword. It is also 0, the unset value.
+    ''' </summary>
+    [Default] = 0
+    Fialova = 1
+    Cervena = 2
+    Modra = 3
+    Zelena = 4
+    Zlta = 5
+End Enum

@@ -1,0 +1,14 @@
+''' <summary>
+'''  enum typ jazyka
+''' </summary>
+Public Enum eTypJazyka
+    ''' <summary>
+    ''' XX comes first, so it is 0 and the default of an unset variable.
+    ''' </summary>
+    XX
+    SK
+    EN
+    CZ
+    RU
+    DE
+End Enum

@@ -1,0 +1,12 @@
+Namespace EcoSun.Web
+Public Class GridOrganizacie
+    Inherits bAspPageGrid
+
+    ''' <summary>
+    ''' Runs on every request, postbacks included, so the grid has its data source before events.
+    ''' </summary>
+    Private Sub frmDefault_Init(sender As Object, e As EventArgs) Handles Me.Init
+        Me.GridOrganizacia1.NastavDataSource()
+    End Sub
+End Class
+End Namespace

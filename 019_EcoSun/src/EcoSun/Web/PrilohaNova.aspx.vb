@@ -1,0 +1,6 @@
+Namespace EcoSun.Web
+Partial Public Class DetailPrilohaNova
+    Inherits bAspPageDetail
+
+End Class
+End Namespace

@@ -1,0 +1,16 @@
+Option Strict On
+Option Explicit On
+
+Namespace EcoSun.Web
+Partial Public Class DetailProjekt
+
+    '''<summary>
+    '''ucEditProjekt control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents ucEditProjekt As Global.EcoSun.Web.ucEdit
+End Class
+End Namespace

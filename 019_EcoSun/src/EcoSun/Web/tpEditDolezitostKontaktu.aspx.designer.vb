@@ -1,0 +1,26 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace EcoSun.Web
+Partial Public Class tpEditDolezitostKontaktu
+
+    '''<summary>
+    '''EditMenu1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents EditMenu1 As EcoSun.Web.ucEditMenuControl
+
+    '''<summary>
+    '''bASPxTextBox1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents bASPxTextBox1 As EcoSun.Web.bASPxTextBox
+End Class
+End Namespace

@@ -1,0 +1,35 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace EcoSun.Web
+Partial Public Class tpEditUzivatel
+    
+    '''<summary>
+    '''EditMenu1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents EditMenu1 As Global.EcoSun.Web.ucEditMenuControl
+    
+    '''<summary>
+    '''bASPxLabel1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents bASPxLabel1 As Global.EcoSun.Web.bASPxLabel
+    
+    '''<summary>
+    '''ASPxTextBox1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents ASPxTextBox1 As Global.EcoSun.Web.bASPxTextBox
+End Class
+End Namespace

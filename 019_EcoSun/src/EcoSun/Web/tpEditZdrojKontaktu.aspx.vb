@@ -1,0 +1,9 @@
+Namespace EcoSun.Web
+''' <summary>
+''' No code of its own; editing comes entirely from tpEdit.
+''' </summary>
+Public Class tpEditZdrojKontaktu
+    Inherits tpEdit
+
+End Class
+End Namespace

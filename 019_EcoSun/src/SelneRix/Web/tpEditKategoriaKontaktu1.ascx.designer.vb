@@ -1,0 +1,26 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace SelneRix.Web
+Partial Public Class tpEditKategoriaKontaktu1
+    
+    '''<summary>
+    '''EditMenu1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents EditMenu1 As Global.SelneRix.Web.ucEditMenuControl
+    
+    '''<summary>
+    '''ASPxTextBox1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents ASPxTextBox1 As Global.SelneRix.Web.bASPxTextBox
+End Class
+End Namespace

@@ -1,0 +1,9 @@
+Namespace SelneRix.Web
+''' <summary>
+''' Adds no code; all edit behavior is inherited from tpEdit.
+''' </summary>
+Public Class tpEditKategoriaOsoby2
+    Inherits tpEdit
+
+End Class
+End Namespace

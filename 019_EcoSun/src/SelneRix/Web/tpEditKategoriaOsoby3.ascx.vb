@@ -1,0 +1,9 @@
+Namespace SelneRix.Web
+''' <summary>
+''' Adds no code; all edit behavior is inherited from tpEdit.
+''' </summary>
+Public Class tpEditKategoriaOsoby3
+    Inherits tpEdit
+
+End Class
+End Namespace

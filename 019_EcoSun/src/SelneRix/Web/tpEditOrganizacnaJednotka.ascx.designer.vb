@@ -1,0 +1,31 @@
+Namespace SelneRix.Web
+Partial Public Class tpEditOrganizacnaJednotka
+
+    '''<summary>
+    '''EditMenu1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents EditMenu1 As Global.SelneRix.Web.ucEditMenuControl
+
+    '''<summary>
+    '''bASPxTextBox1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents bASPxTextBox1 As Global.SelneRix.Web.bASPxTextBox
+
+    '''<summary>
+    '''BASPxTextBox2 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents BASPxTextBox2 As Global.SelneRix.Web.bASPxTextBox
+End Class
+End Namespace

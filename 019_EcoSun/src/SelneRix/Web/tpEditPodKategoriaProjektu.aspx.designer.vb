@@ -1,0 +1,25 @@
+Option Strict On
+Option Explicit On
+
+Namespace SelneRix.Web
+Partial Public Class tpEditPodKategoriaProjektu
+
+    '''<summary>
+    '''EditMenu1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents EditMenu1 As Global.SelneRix.Web.ucEditMenuControl
+
+    '''<summary>
+    '''bASPxTextBox1 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents bASPxTextBox1 As Global.SelneRix.Web.bASPxTextBox
+End Class
+End Namespace

@@ -1,0 +1,10 @@
+Imports System.Web.UI
+Imports System.Web.UI.WebControls
+
+
+Namespace SelneRix.Web
+Partial Public Class tpEditStavZariadenia
+    Inherits tpEdit
+
+End Class
+End Namespace

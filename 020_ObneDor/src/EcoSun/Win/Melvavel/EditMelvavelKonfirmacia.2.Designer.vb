@@ -1,0 +1,71 @@
+Namespace EcoSun.Win.Melvavel
+Partial Class EditMelvavelKonfirmacia
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Private WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BLayoutControl2 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents UPanelGridFileEcoSun1 As ObneDor.EcoSun.Win.Melvavel.uPanelGridFileEcoSun
+    Friend WithEvents BSearchLookUpEditMestoKrstu As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BDateEditDatumKrstu As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BTextEditCeleMelvavelMeno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLookUpEditHospodarskeStredisko As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents RtFpanelKonfirmVers As ObneDor.Fw.Win.RTFpanel
+    Friend WithEvents BSimpleButton5 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButton3 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButton6 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButton2 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButton4 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButton1 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButtonVyctSpisu As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BTextEditMatka As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditOtec As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditEvidCisloOs As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditMiestoNarodenia As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditDatumNarodenia As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditDieta As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents UPnaleInfoAdresaMatkaTrvala As ObneDor.EcoSun.Win.Melvavel.uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoMatka As ObneDor.EcoSun.Win.Melvavel.uPanelInfoOsoba
+    Friend WithEvents UPnaleInfoAdresaOtecTrvala As ObneDor.EcoSun.Win.Melvavel.uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoOtec As ObneDor.EcoSun.Win.Melvavel.uPanelInfoOsoba
+    Friend WithEvents UPnaleInfoAdresaOsobyPrechod As ObneDor.EcoSun.Win.Melvavel.uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoAdresaOsobyTrvala As ObneDor.EcoSun.Win.Melvavel.uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoDieta As ObneDor.EcoSun.Win.Melvavel.uPanelInfoOsoba
+    Friend WithEvents BEnumGridLookUpEditDomKrstu As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents BSearchLookUpEditMiestoKrstu As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView9 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditZapisal As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView8 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BDateEditDatumzapisu As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDatumKonfirm As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BTextEditRok As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BSearchLookUpEditKnaz As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView7 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BTextEditIDCislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLookUpEditXpcCirkZbor As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents RtFpanelPoznamka As ObneDor.Fw.Win.RTFpanel
+    Friend WithEvents LayoutControlItem11 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup5 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem18 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup4 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup6 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem28 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents TabbedControlGroup2 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup15 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem45 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem4 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents LayoutControlItem13 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem15 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem16 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem8 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+End Class
+End Namespace

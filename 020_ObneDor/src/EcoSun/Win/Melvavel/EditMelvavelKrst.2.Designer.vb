@@ -1,0 +1,69 @@
+Namespace EcoSun.Win.Melvavel
+Partial Public Class EditMelvavelKrst
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents TabbedControlGroup4 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup6 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem26 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup20 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem28 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem9 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents LayoutControlGroup19 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents TabbedControlGroup7 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup22 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem29 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup23 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem30 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem10 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BTextEditKrsteny As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem22 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BTextEditDatumNarodenia As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem25 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BTextEditMiestoNarodenia As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BTextEditEvidCisloOs As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem27 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BTextEditOtec As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem31 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BTextEditMatka As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem19 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BSimpleButtonVyctSpisu As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem32 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BSimpleButton2 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButton1 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem33 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem34 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BSimpleButton3 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButton4 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem35 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem36 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BSimpleButton5 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButton6 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem37 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem38 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BSimpleButton7 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButton8 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem39 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem40 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BSimpleButton9 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButton10 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents LayoutControlItem41 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem42 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BTextEditCeleMelvavelMeno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem43 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup15 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem13 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem45 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem8 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem17 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem4 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem12 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents UPnaleInfoAdresaKrstnyRodic3Trvala As uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoKrstnyRodic3 As uPanelInfoOsoba
+End Class
+End Namespace

@@ -1,0 +1,73 @@
+Namespace EcoSun.Win.Melvavel
+Partial Class EditMelvavelOsoba
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BLookUpKategoria3 As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem29 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpStav As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem30 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpDolezitost As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem31 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpZdroj As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem32 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents LayoutControlGroup8 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents BSearchLookUpEditXnoMatka As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditXnoOtec As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView5 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem19 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem33 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BSearchLookUpEditXnoManzel_k As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem34 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BSearchLookUpZamestnanie As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem35 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpEditXpcPovodVierovyz As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem39 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents UPanelGridDeti As uPanelGridMelvavelDeti
+    Friend WithEvents LayoutControlGroup9 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem40 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpEditXpcCirkZbor As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BGridLookUpEditMiestoNarodenia As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem41 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BCheckEditClen As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem42 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BCheckEditOtecNeznamy As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem43 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BCheckEditMatkaNeznama As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem44 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BTextEditEvidCislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem45 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BDateEditDatumZavedenia As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents LayoutControlItem46 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BEnumGridLookUpEditKnazNe As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem47 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BTextEditMeno2 As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem48 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup10 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BDateEditDatumKrstu As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDatumKonfirm As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDatumUmrtia As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDatumPohrebu As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDatumPrihlasenia As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDatumOdhlasenia As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDatumVystupenia As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDatumVstupenia As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BSearchLookUpEditMiestoKonfirm As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView9 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditMestoKrstu As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView6 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditMiestoPohreu As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView7 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BDateEditSobasu As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BEnumGridLookUpEditStav As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem61 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup11 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem49 As DevExpress.XtraLayout.LayoutControlItem
+End Class
+End Namespace

@@ -1,0 +1,73 @@
+Namespace EcoSun.Win.Melvavel
+Partial Class EditMelvavelOsoba
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BLayoutControl2 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents UPanelGridFilePrilohy As uPanelGridFileEcoSun
+    Friend WithEvents BLookUpEditHospodarskeStredisko As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents UPanelGridAdresaZamestnanca As uPanelGridAdresa
+    Friend WithEvents BLookUpEditTitulZa As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpEditRodinnyStav As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BDateEditDatumNarodenia As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BTextEditRodneCislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditRodnePriezvisko As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditObcianskyPreukaz As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BLookUpEditTitul As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BTextEditPriezvisko As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditMeno As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem11 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem6 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents lcAdresy As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem13 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents SplitterItem1 As DevExpress.XtraLayout.SplitterItem
+    Friend WithEvents TabbedControlGroup2 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup6 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem8 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpEditStatnaPrislusnost As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BLookUpEditNarodnost As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem20 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem21 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup7 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BLookUpEditXnoMail As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlItem28 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BEnumGridLookUpEditPohlavie As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem37 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup4 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem17 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup5 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents RtFpanelPoznamka As ObneDor.Fw.Win.RTFpanel
+    Friend WithEvents LayoutControlItem18 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup3 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents UPanelCisla As ObneDor.Fw.Win.uPanelGrid
+    Friend WithEvents LayoutControlItem14 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BTextEditFunkcia As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem15 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpFunkcia As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem16 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpEditXnoTelefon As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlItem22 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpEditXnoMobil As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlItem23 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpEditXnoAdresa As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlItem24 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpEditXnoPrechPobyt As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlItem25 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpKategoria1 As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem26 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpKategoria2 As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem27 As DevExpress.XtraLayout.LayoutControlItem
+End Class
+End Namespace

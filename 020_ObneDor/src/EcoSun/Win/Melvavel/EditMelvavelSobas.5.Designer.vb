@@ -1,0 +1,73 @@
+Namespace EcoSun.Win.Melvavel
+Partial Class EditMelvavelSobas
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents LayoutControlItem46 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem49 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem47 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem48 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem13 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents LayoutControlGroup21 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlGroup24 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents UPnaleInfoAdresaPrechodNevesta As uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoAdresaTrvalaNevesta As uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoNevesta As uPanelInfoOsoba
+    Friend WithEvents TabbedControlGroup8 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup27 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem51 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup25 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem44 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup26 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem50 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BSimpleButton17 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButton16 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButton15 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BSimpleButton14 As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BTextEditMatkaNevesty As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditOtecNevesty As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents UPnaleInfoAdresaMatkaTrvalaNevesty As uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoMatkaNevesty As uPanelInfoOsoba
+    Friend WithEvents UPnaleInfoAdresaOtecTrvalaNevesta As uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoOtecNevesta As uPanelInfoOsoba
+    Friend WithEvents TabbedControlGroup9 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup28 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem52 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup29 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem54 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem53 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem58 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem61 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem4 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents TabbedControlGroup10 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup31 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem55 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup33 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem56 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem57 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem59 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem60 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BTextEditEvidCisloOsNevesta As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditMiestoNarodenianevesta As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditDatumNarodeniaNevesta As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditCeleMelvavelMenoNevesta As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem62 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem63 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem64 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem65 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem12 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BDateEditDatKrstuZenicha As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BSearchLookUpEditMestoKrstuZenicha As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BDateEditDatumKonfirmZenicha As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BSearchLookUpEditMiestoKonfirmZenicha As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView5 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BLabel2 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BLabel1 As ObneDor.Fw.Win.bLabel
+    Friend WithEvents BSearchLookUpEditMiestoKonfirmNevesta As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BDateEditDatumKonfirmNevesta As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BSearchLookUpEditMestoKrstuNevesta As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+End Class
+End Namespace

@@ -1,0 +1,74 @@
+Namespace SelneRix.Win.Melvavel
+Partial Class EditMelvavelKrst
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BLayoutControl2 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents BLookUpEditHospodarskeStredisko As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents LayoutControlItem11 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup5 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents RtFpanelPoznamka As ObneDor.Fw.Win.RTFpanel
+    Friend WithEvents LayoutControlItem18 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BLookUpEditXpcCirkZbor As ObneDor.Fw.Win.bLookUpEditXpc
+    Friend WithEvents BTextEditIDCislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BTextEditRok As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BSearchLookUpEditKnaz As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView7 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditXnoKrstnyRodic2 As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView6 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BSearchLookUpEditXnoKrstnyRodic1 As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents TabbedControlGroup2 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup3 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem6 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BDateEditDatumzapisu As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BDateEditDatumKrstu As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BSearchLookUpEditZapisal As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView8 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem14 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BSearchLookUpEditMiestoKrstu As ObneDor.Fw.Win.bSearchLookUpEditXno
+    Friend WithEvents GridView9 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem15 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BEnumGridLookUpEditDomKrstu As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem16 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BEnumGridLookUpManzelNemanz As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents UPnaleInfoKrsteny As ObneDor.SelneRix.Win.Melvavel.uPanelInfoOsoba
+    Friend WithEvents UPnaleInfoAdresaKrstenyPrechod As ObneDor.SelneRix.Win.Melvavel.uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoAdresaKrstenyTrvala As ObneDor.SelneRix.Win.Melvavel.uPanelInfoAdresa
+    Friend WithEvents TabbedControlGroup3 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup8 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup9 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup10 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents UPnaleInfoAdresaMatkaTrvala As ObneDor.SelneRix.Win.Melvavel.uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoMatka As ObneDor.SelneRix.Win.Melvavel.uPanelInfoOsoba
+    Friend WithEvents UPnaleInfoAdresaOtecTrvala As ObneDor.SelneRix.Win.Melvavel.uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoOtec As ObneDor.SelneRix.Win.Melvavel.uPanelInfoOsoba
+    Friend WithEvents LayoutControlGroup12 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents TabbedControlGroup5 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup13 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem20 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup14 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem21 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup11 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents TabbedControlGroup6 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup16 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem23 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup17 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem24 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents UPnaleInfoAdresaKrstnyRodic2Trvala As ObneDor.SelneRix.Win.Melvavel.uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoKrstnyRodic2 As ObneDor.SelneRix.Win.Melvavel.uPanelInfoOsoba
+    Friend WithEvents UPnaleInfoAdresaKrstnyRodic1Trvala As ObneDor.SelneRix.Win.Melvavel.uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoKrstnyRodic1 As ObneDor.SelneRix.Win.Melvavel.uPanelInfoOsoba
+    Friend WithEvents EmptySpaceItem7 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem6 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem8 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents LayoutControlGroup4 As DevExpress.XtraLayout.LayoutControlGroup
+End Class
+End Namespace

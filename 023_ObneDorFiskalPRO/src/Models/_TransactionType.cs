@@ -1,0 +1,55 @@
+namespace ObneDor.FiskalPRO.Models
+{
+    public enum TransactionType
+    {
+        SalesDocument = 0,
+        StornoSalesDocument = 1,
+        Return = 2,
+        Invoice = 10,
+        StornoInvoice = 11,
+        MoneyIn = 20,
+        MoneyOut = 21,
+        NonFiscalDocument = 30,
+    }
+
+    /// <summary>
+    /// These values match device return codes: 6 OK, 12 not allowed, 16 to 18 card in progress,
+    /// accepted or declined.
+    /// </summary>
+    public enum PaymentResultType
+    {
+        Initiated = 16,
+        Accepted = 17,
+        Declined = 18,
+        AlreadyAccepted = 6,
+        NotAllowed = 12,
+    }
+
+    /// <summary>
+    /// Each item type maps to a short device code through ToCustomString.
+    /// </summary>
+    public enum FtItemType
+    {
+        Positive = 10,
+        ReturnedContainer = 11,
+        Returned = 12,
+        Correction = 13,
+        Discount = 14,
+        Advance = 15,
+        Voucher = 16,
+    }
+
+    /// <summary>
+    /// Each value maps to a short device code through ToCustomString; None gives an empty code.
+    /// </summary>
+    public enum FtItemSpecialRegulation
+    {
+        None = 0,
+        VATReverseCharge = 10,
+        VATExemptionGood = 11,
+        TravelAgency = 12,
+        UsedGood = 13,
+        Artwork = 14,
+        CollectiblesAndAntiques = 15,
+    }
+}

@@ -1,0 +1,70 @@
+Imports System.ComponentModel
+Imports System.Reflection
+Imports System.Runtime.CompilerServices
+
+''' <summary>
+''' The attribute is chosen by the UI culture's LCID. Slovak (1051) reads DescriptionAttribute and
+''' neutral English (9) reads DescriptionEN. Any other culture, including en-US (1033), returns the
+''' member name.
+''' </summary>
+Public Class EnumTranslator
+  Public Shared Function GetTranslation(Of T)(lValue As Object) As String
+    Dim rv As String = String.Empty
+    Dim lMemberInf = GetType(T).GetMember(lValue).firstordefault
+    Select Case My.Application.Culture.LCID
+      Case 1051 ' sk-SK
+        rv = CType(lMemberInf.GetCustomAttributes(GetType(DescriptionAttribute), true).firstordefault, DescriptionAttribute).Description
+      Case 9 ' en
+        rv = CType(lMemberInf.GetCustomAttributes(GetType(DescriptionEN), True).firstordefault, DescriptionEN).Description
+    End Select
+
+
+    If (String.IsNullOrEmpty(rv)) Then
+      ' ak nieje DescriptionEN, tak len vratime jeho CStr nazvu
+      rv = CType(lValue, String)
+    End If
+    Return rv
+  End Function
+
+
+  Public Shared Function GetTranslation(lEnumType As Type, lValue As String) As String
+    Dim rv As String = String.Empty
+    Dim lMemberInf = lEnumType.GetMember(lValue).firstordefault
+    Select Case My.Application.Culture.LCID
+      Case 1051 ' sk-SK
+        ' A member without the attribute yields Nothing here, which then falls back to the name.
+        rv = CType(lMemberInf.GetCustomAttributes(GetType(DescriptionAttribute), true).firstordefault, DescriptionAttribute)?.Description
+      Case 9 ' en
+        rv = CType(lMemberInf.GetCustomAttributes(GetType(DescriptionEN), True).firstordefault, DescriptionEN)?.Description
+    End Select
+
+
+    If (String.IsNullOrEmpty(rv)) Then
+      ' ak nieje DescriptionEN, tak len vratime povodny retazec
+      rv = lValue
+    End If
+    Return rv
+  End Function
+
+End Class
+
+''' <summary>
+''' English caption read by EnumTranslator when the culture LCID is 9.
+''' </summary>
+Public Class DescriptionEN
+  Inherits Attribute
+  Implements IDescriptionML(of String)
+
+  Private _description As String
+  public ReadOnly Property Description As String Implements IDescriptionML(Of String).Description
+    get
+      Return _description
+    End get
+    
+  End Property
+
+  public sub New(lDescription As String)
+    _description = lDescription
+           
+  End sub
+End Class

@@ -1,0 +1,8 @@
+''' <summary>
+''' This marker attribute carries no data; only its presence on a member counts.
+''' </summary>
+<AttributeUsage(AttributeTargets.Property Or AttributeTargets.Field)>
+Public Class NekopirovatAttribute
+    Inherits Attribute
+
+End Class

@@ -1,0 +1,33 @@
+''' <summary>
+''' Values are zero or negative. eViditelnostGridu numbers grid states 1 to 3 instead.
+''' </summary>
+Public Enum InGrid
+    Visible = 0
+    Hidden = -1
+    Never = -2
+End Enum
+
+Public Enum eFormatField
+    FormatNic = 0
+    FormatPredajnaCena = 1
+    FormatKusy = 2
+    FormatNakupnaCena = 3
+    FormatPodlaTpoh = 4
+End Enum
+
+Public Enum eTypOdkazu
+    Sprava = 0
+    Uloha = 1
+    UlohaDoko = 2
+    ''' <summary>
+    ''' 3 is not assigned.
+    ''' </summary>
+    ZmeskanyHovor = 4
+    All = 99
+    AllBezZvuku = 98
+End Enum
+
+Public Enum eTypSlova
+    Jednotné = 0
+    Množné = 1
+End Enum

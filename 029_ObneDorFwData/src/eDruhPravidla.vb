@@ -1,0 +1,9 @@
+''' <summary>
+''' Žiadne is 0, and rule kinds start at 1.
+''' </summary>
+Public Enum eDruhPravidla
+    Žiadne = 0
+    Validačné = 1
+    Delete = 2
+    Commit = 3
+End Enum

@@ -1,0 +1,11 @@
+Public Enum eIsAdmin
+    Neurčený = 0
+    Užívateľ = 1
+    Administrátor = 10
+    AdministrátorSkupina = 100
+    ''' <summary>
+    ''' Declared last, but 50 lies between Administrátor (10) and AdministrátorSkupina (100) in any
+    ''' numeric comparison.
+    ''' </summary>
+    Správca = 50
+End Enum

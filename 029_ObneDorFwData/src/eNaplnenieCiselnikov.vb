@@ -1,0 +1,12 @@
+''' <summary>
+''' Klasicke is 0, the value of an unset field. Per its description, only ReverznaUzavierka copies
+''' existing lists, including custom edits.
+''' </summary>
+Public Enum eNaplnenieCiselnikov
+    <System.ComponentModel.Description("Klasické (po prvom spustení aplikácie - naplniť aktuálny rok základnými číselníkmi)")>
+    Klasicke = 0
+    <System.ComponentModel.Description("Opakované (naplnenie starších rokov základnými číselníkmi)")>
+    Opakovane = 1
+    <System.ComponentModel.Description("Reverzná uzávierka - kopírovanie existujúcich číselníkov do starších rokov (vrátane vlastných úprav)")>
+    ReverznaUzavierka = 2
+End Enum

@@ -1,0 +1,15 @@
+''' <summary>
+''' -1 defers to the group and 0 denies, unlike eOpravnenieAgendaUzivatelPZ, where 0 defers and 2
+''' denies.
+''' </summary>
+Public Enum ePristup
+    <System.ComponentModel.Description("Podľa práv skupiny")>
+    <DescriptionEN("By group permissions")>
+    Skupina = -1
+
+    <DescriptionEN("Denied")>
+    Zakázané = 0
+
+    <DescriptionEN("Allowed")>
+    Povolené = 1
+End Enum

@@ -1,0 +1,17 @@
+''' <summary>
+''' Nezobrazovať is 0 and 1 to 3 are the visible variants, so any value above 0 means shown.
+''' </summary>
+Public Enum ePruhNadpis
+    <System.ComponentModel.Description("Nezobrazovať")>
+    <DescriptionEN("No visible")>
+    Nezobrazovať = 0
+    <System.ComponentModel.Description("Zobrazovať (jednofarebný)")>
+    <DescriptionEN("Visible (monochrome)")>
+    ZobrazovaťJednofarebný = 1
+    <System.ComponentModel.Description("Zobrazovať (farebne odlíšený po moduloch)")>
+    <DescriptionEN("Visible (color-coded modules)")>
+    ZobrazovaťFarbyPoModuloch = 2
+    <System.ComponentModel.Description("Zobrazovať (farebne odlíšený po agendách)")>
+    <DescriptionEN("Visible (color-coded agendas)")>
+    ZobrazovaťFarbyPoAgendách = 3
+End Enum

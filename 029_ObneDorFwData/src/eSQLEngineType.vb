@@ -1,0 +1,16 @@
+Public Enum eSQLEngineType
+    MSSQLCE = 1
+    MSSQL = 2
+    MySQL = 3
+    PostgreSQL = 4
+    Oracle = 5
+    Firebird = 6
+    SQLite = 7
+    Access = 8 'OLD
+    XML = 99
+
+    ''' <summary>
+    ''' Other is 0, so an unset field of this type reads as Other.
+    ''' </summary>
+    Other = 0
+End Enum

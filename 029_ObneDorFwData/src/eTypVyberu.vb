@@ -1,0 +1,24 @@
+''' <summary>
+''' Values skip 3 and 4, so casting an arbitrary integer may match no member.
+''' </summary>
+Public Enum eTypVyberu
+    <DescriptionEN("Current (selected records)")>
+    <System.ComponentModel.Description("Aktuálny (vybrané záznamy)")>
+    Aktualny_Zaznam = 0
+
+    <DescriptionEN("Selected by 'X' key")>
+    <System.ComponentModel.Description("Označné klávesou 'X'")>
+    Vybrané_symbolom_X = 1
+
+    <DescriptionEN("Selected by 'V' key")>
+    <System.ComponentModel.Description("Označné klávesou 'V'")>
+    Vybrané_symbolom_V = 2
+
+    <DescriptionEN("Custom select")>
+    <System.ComponentModel.Description("Vlastný výber")>
+    Vlastny_vyber = 5
+
+    <DescriptionEN("All records")>
+    <System.ComponentModel.Description("Všetky záznamy")>
+    Vsetky_zaznamy = 6
+End Enum

@@ -1,0 +1,8 @@
+''' <summary>
+''' NoGroup is 0, the value of an unset field.
+''' </summary>
+Public Enum enumTypDat
+    NoGroup = 0
+    IsGroup = 1
+    IsInGroup = 2
+End Enum

@@ -1,0 +1,14 @@
+''' <summary>
+''' Values rise with each newer member, and the newest is listed first. A numeric comparison tests
+''' for a minimum version.
+''' </summary>
+Public Enum enumVerziaRLFO
+    VerRLFO_2025_11_01 = 7 'od 21.11.25
+    VerRLFO_2022_12_14 = 6 'od 15.12.22
+    VerRLFO_2021_11_16 = 5 'od 17.11.21
+    VerRLFO_2021_05_18 = 4 'od 19.05.21
+    VerRLFO_2020_12_27 = 3 'od 28.12.20
+    VerRLFO_2020_03_30 = 2
+    VerRLFO_2018_06_26 = 1
+    VerRLFO_prva = 0
+End Enum

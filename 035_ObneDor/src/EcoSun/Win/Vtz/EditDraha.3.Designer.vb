@@ -1,0 +1,6 @@
+Namespace EcoSun.Win.Vtz
+Partial Class EditDraha
+    Inherits EditZariadenieBase
+
+End Class
+End Namespace

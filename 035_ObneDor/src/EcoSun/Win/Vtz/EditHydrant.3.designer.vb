@@ -1,0 +1,7 @@
+Namespace EcoSun.Win.Vtz
+Partial Class EditHydrant
+    Inherits ObneDor.EcoSun.Win.Vtz.EditZariadenieBase
+
+    Private WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+End Class
+End Namespace

@@ -1,0 +1,109 @@
+Imports ObneDor.Fw.Win
+
+Namespace EcoSun.Win.Vtz
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class EditKalibracia
+    Inherits ObneDor.EcoSun.Win.Vtz.EditZariadenieBase
+
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BLookUpEditXnoUmiestnenie As bLookUpEditXno
+    Friend WithEvents BLayoutControl1 As bLayoutControl
+    Friend WithEvents UPanelGridPorucha As uPanelGridPorucha
+    Friend WithEvents UPanelGridZoznamDokumetnacie1 As uPanelGridZoznamDokumentacie
+    Friend WithEvents UPanelGridDefiniciaPrehliadky As uPanelGridPrehliadky
+    Friend WithEvents BSimpleButtonDefiniciaPrehliadok As bSimpleButton
+    Friend WithEvents BLookUpEditXnoSkupinaDruh As bLookUpEditXno
+    Friend WithEvents UPanelGridPolozkyZariadenia As uPanelGridPolozkyZariadenia
+    Friend WithEvents BDateEditDatumZaradenia As bDateEdit
+    Friend WithEvents BTextEditUmiestnenieText As bTextEdit
+    Friend WithEvents BCheckEditVyhovujeStavu As bCheckEdit
+    Friend WithEvents BTextEditPopisStavu As bTextEdit
+    Friend WithEvents BLookUpEditXnoStav As bLookUpEditXno
+    Friend WithEvents BLookUpEditXnoZodpovedny As bLookUpEditXno
+    Friend WithEvents BGridLookUpEditXnoPrevadzka As bGridLookUpEditXno
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BLookUpEditXnoDruhZariadenia As bLookUpEditXno
+    Friend WithEvents UPanelGridPrehliadky As uPanelGridPrehliadky
+    Friend WithEvents RtFpanelPoznamka As RTFpanel
+    Friend WithEvents UPanelGridFilePrilohy As uPanelGridFile
+    Friend WithEvents BTextEditVyrobca As bTextEdit
+    Friend WithEvents BTextEditTypoveOznacenie As bTextEdit
+    Friend WithEvents BTextEditNazov As bTextEdit
+    Friend WithEvents BTextEditPiatyParameter As bTextEdit
+    Friend WithEvents BTextEditStvrtyParameter As bTextEdit
+    Friend WithEvents BTextEditTretiParameter As bTextEdit
+    Friend WithEvents BTextEditDruhyParameter As bTextEdit
+    Friend WithEvents BTextEditPrvyParameter As bTextEdit
+    Friend WithEvents BTextEditDokumentacia As bTextEdit
+    Friend WithEvents BTextEditVyrobneCislo As bTextEdit
+    Friend WithEvents BLookUpEditXnoTypZariadenia As bLookUpEditXno
+    Friend WithEvents BTextEditEvidencneCislo As bTextEditEAN
+    Friend WithEvents BGridLookUpEditXnoOrganizacia As bGridLookUpEditXno
+    Friend WithEvents BGridLookUpEditXno1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem13 As bLayoutControlItem
+    Friend WithEvents LayoutControlGroup1 As bLayoutControlGroup
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup9 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem7 As bLayoutControlItem
+    Friend WithEvents LayoutControlGroup4 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItemPrvy As bLayoutControlItem
+    Friend WithEvents LayoutControlItemDruhy As bLayoutControlItem
+    Friend WithEvents LayoutControlItemTreti As bLayoutControlItem
+    Friend WithEvents LayoutControlItemStvrty As bLayoutControlItem
+    Friend WithEvents LayoutControlItemPiaty As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem3 As bEmptySpaceItem
+    Friend WithEvents LayoutControlGroup8 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem17 As bLayoutControlItem
+    Friend WithEvents LayoutControlGroup10 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem18 As bLayoutControlItem
+    Friend WithEvents LayoutControlGroup7 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem16 As bLayoutControlItem
+    Friend WithEvents LayoutControlGroup2 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem25 As bLayoutControlItem
+    Friend WithEvents LayoutControlGroup3 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem10 As bLayoutControlItem
+    Friend WithEvents GroupHlavny As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem1 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem8 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem9 As bLayoutControlItem
+    Friend WithEvents LayoutControlItemPrevadzka As bLayoutControlItem
+    Friend WithEvents LayoutControlItem4 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem2 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem22 As bLayoutControlItem
+    Friend WithEvents LayoutControlItemSkupinaDruh As bLayoutControlItem
+    Friend WithEvents LayoutControlItemDefiniciaPrehliadok As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem6 As bEmptySpaceItem
+    Friend WithEvents GroupPodrobnosti As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem12 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem3 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem11 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem6 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem19 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem20 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem21 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem23 As bLayoutControlItem
+    Friend WithEvents LayoutControlItemZodpovedny As bLayoutControlItem
+    Friend WithEvents LayoutControlGroup5 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem14 As bLayoutControlItem
+    Friend WithEvents BLookUpEditXnoDruhMerania As bLookUpEditXno
+    Friend WithEvents LayoutControlItem26 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem24 As bLayoutControlItem
+    Friend WithEvents BTextEditRokVyrobyZariadenia As bTextEdit
+    Friend WithEvents LayoutControlItemRokVyroby As bLayoutControlItem
+    Friend WithEvents BLookUpEditXnoPrideleneOsobe As bLookUpEditXno
+    Friend WithEvents BLookUpEditXnoKategoriaZariadenia As bLookUpEditXno
+    Friend WithEvents lciKategoriaZariadenia As bLayoutControlItem
+    Friend WithEvents lciPrideleneOsobe As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem4 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem5 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem7 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BTextEditDodavatel As bTextEdit
+    Friend WithEvents BLayoutControlItem1 As bLayoutControlItem
+    Friend WithEvents BLookUpEditXnoHS As bLookUpEditXno
+    Friend WithEvents lciHS As bLayoutControlItem
+    Friend WithEvents BTextEditPopisZariadenia As bTextEdit
+    Friend WithEvents lciPopisZariadenia As bLayoutControlItem
+End Class
+End Namespace

@@ -1,0 +1,8 @@
+Imports ObneDor.Fw.Win
+
+Namespace EcoSun.Win.Vtz
+Partial Class EditPHP
+    Inherits EditZariadenieBase
+
+End Class
+End Namespace

@@ -1,0 +1,130 @@
+Imports ObneDor.Fw.Win
+
+Namespace EcoSun.Win.Vtz
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class EditPHPV3
+    Inherits EditZariadenieBase
+
+    'Vyžaduje Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents BLayoutControl1 As bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As bLayoutControlGroup
+    Friend WithEvents BTextEditEvidCislo As bTextEditEAN
+    Friend WithEvents LayoutControlItem1 As bLayoutControlItem
+    Friend WithEvents BTextEditVyrobneCislo As bTextEdit
+    Friend WithEvents LayoutControlItem5 As bLayoutControlItem
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents SimpleLabelItem1 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItem2 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents EmptySpaceItem2 As bEmptySpaceItem
+    Friend WithEvents SimpleLabelItem3 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents EmptySpaceItem3 As bEmptySpaceItem
+    Friend WithEvents TabbedControlGroup2 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup3 As bLayoutControlGroup
+    Friend WithEvents BTextEditPlastVystroj As bTextEdit
+    Friend WithEvents BTextEditPlastPracTeplota As bTextEdit
+    Friend WithEvents BTextEditPlastSkusobnyPretlak As bTextEdit
+    Friend WithEvents BTextPlastPracPretlak As bTextEdit
+    Friend WithEvents BTextEditPlastObjem As bTextEdit
+    Friend WithEvents BTextEditDruhPaliva As bTextEdit
+    Friend WithEvents BTextEditVystupnaTeplota As bTextEdit
+    Friend WithEvents BTextEditTeplNaplVody As bTextEdit
+    Friend WithEvents BTextEditVyhrevnaPlocha As bTextEdit
+    Friend WithEvents BTextEditVykon As bTextEdit
+    Friend WithEvents LayoutControlItem21 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem22 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem23 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem24 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem25 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem26 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem27 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem28 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem29 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem30 As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem5 As bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem8 As bEmptySpaceItem
+    Friend WithEvents UPanelGridFilePrilohy As uPanelGridFile
+    Friend WithEvents LayoutControlGroup5 As bLayoutControlGroup
+    Friend WithEvents LayoutControlGroup6 As bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem6 As bEmptySpaceItem
+    Friend WithEvents RtFpanel1 As RTFpanel
+    Friend WithEvents SimpleSeparator1 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents LayoutControlGroup2 As bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem1 As bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem4 As bEmptySpaceItem
+    Friend WithEvents RtFpanel2 As RTFpanel
+    Friend WithEvents LayoutControlGroup11 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem8 As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem7 As bEmptySpaceItem
+    Friend WithEvents LayoutControlGroup12 As bLayoutControlGroup
+    Friend WithEvents BTextPoSysNajPracPretlak As bTextEdit
+    Friend WithEvents LayoutControlItem6 As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem12 As bEmptySpaceItem
+    Friend WithEvents BTextPotSysDlzkaPotrubia As bTextEdit
+    Friend WithEvents BTextPotSysPracovnaLatka As bTextEdit
+    Friend WithEvents BTextPotSysVykonCerpadla As bTextEdit
+    Friend WithEvents BTextPotSysMenovitaSvetlost As bTextEdit
+    Friend WithEvents BTextPotSysVypocPretlak As bTextEdit
+    Friend WithEvents BTextPotSysSkusPretlak As bTextEdit
+    Friend WithEvents BTextPotSysNajvPracTeplota As bTextEdit
+    Friend WithEvents LayoutControlItem17 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem18 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem19 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem20 As bLayoutControlItem
+    Friend WithEvents LayoutControlGroup13 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem31 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem32 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem33 As bLayoutControlItem
+    Friend WithEvents BTextUmiestnenie2 As bTextEdit
+    Friend WithEvents LayoutControlItem11 As bLayoutControlItem
+    Friend WithEvents BLookUpEditXnoDruhZariadenia As bLookUpEditXno
+    Friend WithEvents BGridLookUpEditXnoOrganizacia As bGridLookUpEditXno
+    Friend WithEvents BGridLookUpEditXno1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem7 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem13 As bLayoutControlItem
+    Friend WithEvents BGridLookUpEditXnoPrevadzka As bGridLookUpEditXno
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GroupHlavny As bLayoutControlGroup
+    Friend WithEvents NahladHlavnehoObrazka1 As NahladHlavnehoObrazkaVTZV3
+    Friend WithEvents LayoutControlItemObrazok As bLayoutControlItem
+    Friend WithEvents EmptySpaceItemObrazok As bEmptySpaceItem
+    Friend WithEvents LayoutControlItemPrevadzka As bLayoutControlItem
+    Friend WithEvents BLookUpEditXnoUmiestnenie As bLookUpEditXno
+    Friend WithEvents LayoutControlItem4 As bLayoutControlItem
+    Friend WithEvents LayoutControlGroup7 As bLayoutControlGroup
+    Friend WithEvents LayoutControlGroup9 As bLayoutControlGroup
+    Friend WithEvents UPanelGridPrehliadky1 As uPanelGridPrehliadky
+    Friend WithEvents LayoutControlItem3 As bLayoutControlItem
+    Friend WithEvents LayoutControlGroup14 As bLayoutControlGroup
+    Friend WithEvents UPanelGridPolozkyZariadenia1 As uPanelGridPolozkyZariadenia
+    Friend WithEvents LayoutControlItem9 As bLayoutControlItem
+    Friend WithEvents UPanelGridZoznamDokumetnacie1 As uPanelGridZoznamDokumentacie
+    Friend WithEvents LayoutControlGroup15 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem37 As bLayoutControlItem
+    Friend WithEvents UPanelGridNedostatky As uPanelGridZoznamNedostatkovV3
+    Friend WithEvents LayoutControlGroupNedostatky As bLayoutControlGroup
+    Friend WithEvents LayoutControlItemNedostatky As bLayoutControlItem
+    Friend WithEvents UPanelGridPorucha As uPanelGridPorucha
+    Friend WithEvents LayoutControlGroup16 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem2 As bLayoutControlItem
+    Friend WithEvents LayoutControlGroup4 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem36 As bLayoutControlItem
+    Friend WithEvents LayoutControlGroup8 As bLayoutControlGroup
+    Friend WithEvents LayoutControlItem40 As bLayoutControlItem
+    Friend WithEvents BLookUpEditXnoSkupinaDruh As bLookUpEditXno
+    Friend WithEvents LayoutControlItem39 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem38 As bLayoutControlItem
+    Friend WithEvents BSimpleButtonDefiniciaPrehliadok As bSimpleButton
+    Friend WithEvents LayoutControlItem41 As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem10 As bEmptySpaceItem
+    Friend WithEvents UPanelGridDefiniciaPrehliadok As uPanelGridPrehliadky
+    Friend WithEvents LayoutControlItem43 As bLayoutControlItem
+    Friend WithEvents BLookUpEditXnoDruhMerania As bLookUpEditXno
+    Friend WithEvents LayoutControlItem45 As bLayoutControlItem
+    Friend WithEvents LayoutControlItem44 As bLayoutControlItem
+    Friend WithEvents BLayoutControlGroup1 As bLayoutControlGroup
+    Friend WithEvents TechParamPHPV31 As TechParamPHPV3
+    Friend WithEvents LayoutControlItemTechParamPHPV3 As bLayoutControlItem
+End Class
+End Namespace

@@ -1,0 +1,75 @@
+Namespace EcoSun.Win.Vtz
+Partial Class EditPoziarnyUzaverV3
+    Inherits ObneDor.EcoSun.Win.Vtz.EditZariadenieBase
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BTextEditEvidCislo As ObneDor.Fw.Win.bTextEditEAN
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditVyrobneCislo As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents SimpleLabelItem1 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents SimpleLabelItem2 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents SimpleLabelItem3 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents EmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents TabbedControlGroup2 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BTextEditPlastVystroj As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPlastPracTeplota As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPlastSkusobnyPretlak As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextPlastPracPretlak As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditPlastObjem As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditDruhPaliva As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditVystupnaTeplota As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditTeplNaplVody As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditVyhrevnaPlocha As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextEditVykon As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem21 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem22 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem23 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem24 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem25 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem26 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem27 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem28 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem29 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem30 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem8 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents UPanelGridFilePrilohy As ObneDor.Fw.Win.uPanelGridFile
+    Friend WithEvents LayoutControlGroup5 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlGroup6 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem6 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlGroup8 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents RtFpanel1 As ObneDor.Fw.Win.RTFpanel
+    Friend WithEvents LayoutControlItem40 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents SimpleSeparator1 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents LayoutControlGroup2 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents RtFpanel2 As ObneDor.Fw.Win.RTFpanel
+    Friend WithEvents LayoutControlGroup11 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem7 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlGroup12 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BTextPoSysNajPracPretlak As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem12 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BTextPotSysDlzkaPotrubia As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextPotSysPracovnaLatka As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextPotSysVykonCerpadla As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextPotSysMenovitaSvetlost As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextPotSysVypocPretlak As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextPotSysSkusPretlak As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents BTextPotSysNajvPracTeplota As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem17 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem18 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem19 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem20 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlGroup13 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem31 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem32 As ObneDor.Fw.Win.bLayoutControlItem
+End Class
+End Namespace

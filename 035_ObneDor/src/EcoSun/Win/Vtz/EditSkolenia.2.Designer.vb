@@ -1,0 +1,69 @@
+Namespace EcoSun.Win.Vtz
+Partial Class EditSkolenia
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BGridLookUpEditXnoOrganizacia As ObneDor.Fw.Win.bGridLookUpEditXno
+    Friend WithEvents BGridLookUpEditXno1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BDateEditTerminSkolenia As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents UPanelSkoleniaUcastnici As uPanelGridSkoleniaUcastnici
+    Friend WithEvents BDateEditDatumSkolenia As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BCheckEditDokoncene As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents BDateEditVyberDatumDo As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents BLookUpEditXnoOpakovaneSkolenie As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BMemoEditPopis As ObneDor.Fw.Win.bMemoEdit
+    Friend WithEvents BTextEditZadanie As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents SplitterItem1 As ObneDor.Fw.Win.bSplitterItem
+    Friend WithEvents BSimpleButtonVyberUcastnikov As ObneDor.Fw.Win.bSimpleButton
+    Friend WithEvents BLookUpEditXnoZodpovedny As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlGroup4 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents UPanelGridFile1 As ObneDor.Fw.Win.uPanelGridFile
+    Private WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents LayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditKalendar As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents TabbedControlGroup2 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LCGroupZadanie As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlGroup5 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents EmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem10 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents LayoutControlItem9 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents GroupKalendar As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BTextEditPredmet As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem14 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditMiesto As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents edLabel As DevExpress.XtraScheduler.UI.AppointmentLabelEdit
+    Friend WithEvents LayoutControlItem16 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents edStatus As DevExpress.XtraScheduler.UI.AppointmentStatusEdit
+    Friend WithEvents LayoutControlItem17 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BDateEditZaciatok As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents LayoutControlItem18 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BDateEditKoniec As ObneDor.Fw.Win.bDateEdit
+    Friend WithEvents LayoutControlItem19 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTimeEditKoniec As ObneDor.Fw.Win.bTimeEdit
+    Friend WithEvents BTimeEditZaciatok As ObneDor.Fw.Win.bTimeEdit
+    Friend WithEvents LayoutControlItem20 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem21 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditCelodenna As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem22 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditXnoZodpovednyKalendar As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlItem23 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCheckEditPripomienka As ObneDor.Fw.Win.bCheckEdit
+    Friend WithEvents LayoutControlItem24 As ObneDor.Fw.Win.bLayoutControlItem
+End Class
+End Namespace

@@ -1,0 +1,74 @@
+Namespace EcoSun.Win.Vtz
+Partial Class TechParamZdvihacieVTZ
+    Inherits ObneDor.Fw.Win.bPanelData
+
+    Friend WithEvents BLayoutControlTechParamZdvihacieVTZ As ObneDor.Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup5 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlGroup2 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlGroup4 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlGroup6 As ObneDor.Fw.Win.bLayoutControlGroup
+    Friend WithEvents BCalcEditZdvihNosnost As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditZdvih As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditMenovitaRychlost As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditRozpatieVylozenie As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditZdvihOvladanie As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditZdvihPohon As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BCalcEditVyskaOtvoruBrany As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditSirkaOtvoruBrany As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BImageComboBoxEditTypViazaciehoProstriedku As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem9 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditXnoDruhViazaciehoProstriedku As ObneDor.Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlItem10 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditPriemer As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditPocetDrotovPramenov As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditHrubkaClankovRetaze As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditSirkaClankovRetaze As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem14 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditRoztecClankovRetaze As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BTextEditTrieda As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem16 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditDlzka As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem17 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditVaha As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem18 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem6 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BTextEditDruhVozika As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem19 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditTypVozika As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem20 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BImageComboBoxEditPalivoVozika As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem21 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BImageComboBoxEditDruhTrakcieVozika As ObneDor.Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem22 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditMaxVykonVozika As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem23 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem7 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem8 As ObneDor.Fw.Win.bEmptySpaceItem
+    Friend WithEvents BTextEditPocetStanicNakladisk As ObneDor.Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem24 As ObneDor.Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditRychlostZdvihu As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditRychlostMacky As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditRychlostZeriava As ObneDor.Fw.Win.bCalcEdit
+    Friend WithEvents BLayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
+End Class
+End Namespace

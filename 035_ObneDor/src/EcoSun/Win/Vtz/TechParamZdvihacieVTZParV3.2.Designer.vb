@@ -1,0 +1,74 @@
+Namespace EcoSun.Win.Vtz
+Partial Class TechParamZdvihacieVTZParV3
+    Inherits ObneDor.Fw.Win.bPanelData
+
+    Friend WithEvents BLayoutControlTechParamZdvihacieVTZ As Fw.Win.bLayoutControl
+    Friend WithEvents LayoutControlGroup1 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup5 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlGroup2 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlGroup3 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlGroup4 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents LayoutControlGroup6 As Fw.Win.bLayoutControlGroup
+    Friend WithEvents BCalcEditZdvihNosnost As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem1 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditZdvih As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem2 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditMenovitaRychlost As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem3 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditRozpatieVylozenie As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem4 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditZdvihOvladanie As Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlItem5 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditZdvihPohon As Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlItem6 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem2 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents BCalcEditVyskaOtvoruBrany As Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditSirkaOtvoruBrany As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem7 As Fw.Win.bLayoutControlItem
+    Friend WithEvents LayoutControlItem8 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem3 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents BImageComboBoxEditTypViazaciehoProstriedku As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem9 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BLookUpEditXnoDruhViazaciehoProstriedku As Fw.Win.bLookUpEditXno
+    Friend WithEvents LayoutControlItem10 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditPriemer As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem11 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditPocetDrotovPramenov As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem12 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditHrubkaClankovRetaze As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem13 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditSirkaClankovRetaze As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem14 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditRoztecClankovRetaze As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem15 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem4 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents BTextEditTrieda As Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem16 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditDlzka As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem17 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditVaha As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem18 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem5 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem6 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents BTextEditDruhVozika As Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem19 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BTextEditTypVozika As Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem20 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BImageComboBoxEditPalivoVozika As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem21 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BImageComboBoxEditDruhTrakcieVozika As Fw.Win.bImageComboBoxEdit
+    Friend WithEvents LayoutControlItem22 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditMaxVykonVozika As Fw.Win.bCalcEdit
+    Friend WithEvents LayoutControlItem23 As Fw.Win.bLayoutControlItem
+    Friend WithEvents EmptySpaceItem7 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents EmptySpaceItem8 As Fw.Win.bEmptySpaceItem
+    Friend WithEvents BTextEditPocetStanicNakladisk As Fw.Win.bTextEdit
+    Friend WithEvents LayoutControlItem24 As Fw.Win.bLayoutControlItem
+    Friend WithEvents BCalcEditRychlostZdvihu As Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditRychlostMacky As Fw.Win.bCalcEdit
+    Friend WithEvents BCalcEditRychlostZeriava As Fw.Win.bCalcEdit
+    Friend WithEvents BLayoutControlGroup1 As Fw.Win.bLayoutControlGroup
+End Class
+End Namespace

@@ -1,0 +1,103 @@
+Namespace EcoSun.Win.Vtz
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class uPanelGridZariadenieDraha
+    Inherits uPanelGridZariadenieVTZ
+
+    'Uvo貽uje metodu Dispose na uvo祉칩vanej form ako as콘 rob칤 zoznam komponentov.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Vy쬬duje Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'Pozor: Nasleduj칰ca procedra je vy쬬dovan치 Windows Form Designerom.
+    'M칪쬰 sa upravova콘 pomocou Windows Form Designera.  
+    'Neupravujte j pomocou editora k칩du. 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(uPanelGridZariadenieDraha))
+        Me.BarButtonItemKartaDraha = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemZoznamVTZ = New DevExpress.XtraBars.BarButtonItem()
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BarManagerGrid
+        '
+        Me.BarManagerGrid.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonItemKartaDraha, Me.BarButtonItemZoznamVTZ})
+        '
+        'BarHlavny
+        '
+        Me.BarHlavny.OptionsBar.AllowQuickCustomization = False
+        Me.BarHlavny.OptionsBar.DisableClose = True
+        Me.BarHlavny.OptionsBar.DisableCustomization = True
+        Me.BarHlavny.OptionsBar.DrawDragBorder = False
+        Me.BarHlavny.OptionsBar.UseWholeRow = True
+        '
+        'BarStatic
+        '
+        Me.BarStatic.OptionsBar.AllowQuickCustomization = False
+        Me.BarStatic.OptionsBar.DrawDragBorder = False
+        Me.BarStatic.OptionsBar.UseWholeRow = True
+        '
+        'GridControl
+        '
+        Me.GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip = CType(resources.GetObject("GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip"), DevExpress.Utils.DefaultBoolean)
+        Me.GridControl.EmbeddedNavigator.Anchor = CType(resources.GetObject("GridControl.EmbeddedNavigator.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.GridControl.EmbeddedNavigator.BackgroundImageLayout = CType(resources.GetObject("GridControl.EmbeddedNavigator.BackgroundImageLayout"), System.Windows.Forms.ImageLayout)
+        Me.GridControl.EmbeddedNavigator.ImeMode = CType(resources.GetObject("GridControl.EmbeddedNavigator.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.GridControl.EmbeddedNavigator.TextLocation = CType(resources.GetObject("GridControl.EmbeddedNavigator.TextLocation"), DevExpress.XtraEditors.NavigatorButtonsTextLocation)
+        Me.GridControl.EmbeddedNavigator.ToolTipIconType = CType(resources.GetObject("GridControl.EmbeddedNavigator.ToolTipIconType"), DevExpress.Utils.ToolTipIconType)
+        '
+        'GridView
+        '
+        Me.GridView.Appearance.EvenRow.BackColor = CType(resources.GetObject("GridView.Appearance.EvenRow.BackColor"), System.Drawing.Color)
+        Me.GridView.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView.Appearance.OddRow.BackColor = CType(resources.GetObject("GridView.Appearance.OddRow.BackColor"), System.Drawing.Color)
+        Me.GridView.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView.OptionsHint.ShowCellHints = False
+        Me.GridView.OptionsHint.ShowFooterHints = False
+        Me.GridView.OptionsView.ShowGroupPanel = False
+        Me.GridView.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView.OptionsView.ShowVerticalLines = DevExpress.Utils.DefaultBoolean.[False]
+        '
+        'BarButtonItemKartaDraha
+        '
+        resources.ApplyResources(Me.BarButtonItemKartaDraha, "BarButtonItemKartaDraha")
+        Me.BarButtonItemKartaDraha.Id = 38
+        Me.BarButtonItemKartaDraha.Name = "BarButtonItemKartaDraha"
+        '
+        'BarButtonItemZoznamVTZ
+        '
+        resources.ApplyResources(Me.BarButtonItemZoznamVTZ, "BarButtonItemZoznamVTZ")
+        Me.BarButtonItemZoznamVTZ.Id = 39
+        Me.BarButtonItemZoznamVTZ.Name = "BarButtonItemZoznamVTZ"
+        '
+        'uPanelGridZariadenieDraha
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.Name = "uPanelGridZariadenieDraha"
+        Me.SchovavatZalozku = True
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents BarButtonItemKartaDraha As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemZoznamVTZ As DevExpress.XtraBars.BarButtonItem
+End Class
+End Namespace

@@ -1,0 +1,112 @@
+Namespace EcoSun.Win.Vtz
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class uPanelGridZariadeniePlynove
+    Inherits uPanelGridZariadenieVTZ
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(uPanelGridZariadeniePlynove))
+        Me.BarButtonItemKartaPlynova = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemKartaPlynovaRozsirena = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItemZoznamPlynovych = New DevExpress.XtraBars.BarButtonItem()
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BarManagerGrid
+        '
+        Me.BarManagerGrid.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonItemKartaPlynova, Me.BarButtonItemKartaPlynovaRozsirena, Me.BarButtonItemZoznamPlynovych})
+        Me.BarManagerGrid.MaxItemId = 41
+        '
+        'BarHlavny
+        '
+        Me.BarHlavny.OptionsBar.AllowQuickCustomization = False
+        Me.BarHlavny.OptionsBar.DisableClose = True
+        Me.BarHlavny.OptionsBar.DisableCustomization = True
+        Me.BarHlavny.OptionsBar.DrawDragBorder = False
+        Me.BarHlavny.OptionsBar.UseWholeRow = True
+        '
+        'BarStatic
+        '
+        Me.BarStatic.OptionsBar.AllowQuickCustomization = False
+        Me.BarStatic.OptionsBar.DrawDragBorder = False
+        Me.BarStatic.OptionsBar.UseWholeRow = True
+        '
+        'GridControl
+        '
+        Me.GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip = CType(resources.GetObject("GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip"), DevExpress.Utils.DefaultBoolean)
+        Me.GridControl.EmbeddedNavigator.Anchor = CType(resources.GetObject("GridControl.EmbeddedNavigator.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.GridControl.EmbeddedNavigator.BackgroundImageLayout = CType(resources.GetObject("GridControl.EmbeddedNavigator.BackgroundImageLayout"), System.Windows.Forms.ImageLayout)
+        Me.GridControl.EmbeddedNavigator.ImeMode = CType(resources.GetObject("GridControl.EmbeddedNavigator.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.GridControl.EmbeddedNavigator.TextLocation = CType(resources.GetObject("GridControl.EmbeddedNavigator.TextLocation"), DevExpress.XtraEditors.NavigatorButtonsTextLocation)
+        Me.GridControl.EmbeddedNavigator.ToolTipIconType = CType(resources.GetObject("GridControl.EmbeddedNavigator.ToolTipIconType"), DevExpress.Utils.ToolTipIconType)
+        '
+        'GridView
+        '
+        Me.GridView.Appearance.EvenRow.BackColor = CType(resources.GetObject("GridView.Appearance.EvenRow.BackColor"), System.Drawing.Color)
+        Me.GridView.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView.Appearance.OddRow.BackColor = CType(resources.GetObject("GridView.Appearance.OddRow.BackColor"), System.Drawing.Color)
+        Me.GridView.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView.OptionsHint.ShowCellHints = False
+        Me.GridView.OptionsHint.ShowFooterHints = False
+        Me.GridView.OptionsView.ShowGroupPanel = False
+        Me.GridView.OptionsView.ShowHorizontalLines = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GridView.OptionsView.ShowVerticalLines = DevExpress.Utils.DefaultBoolean.[False]
+        '
+        'BarButtonItemKartaPlynova
+        '
+        resources.ApplyResources(Me.BarButtonItemKartaPlynova, "BarButtonItemKartaPlynova")
+        Me.BarButtonItemKartaPlynova.Id = 38
+        Me.BarButtonItemKartaPlynova.Name = "BarButtonItemKartaPlynova"
+        '
+        'BarButtonItemKartaPlynovaRozsirena
+        '
+        resources.ApplyResources(Me.BarButtonItemKartaPlynovaRozsirena, "BarButtonItemKartaPlynovaRozsirena")
+        Me.BarButtonItemKartaPlynovaRozsirena.Id = 39
+        Me.BarButtonItemKartaPlynovaRozsirena.Name = "BarButtonItemKartaPlynovaRozsirena"
+        '
+        'BarButtonItemZoznamPlynovych
+        '
+        resources.ApplyResources(Me.BarButtonItemZoznamPlynovych, "BarButtonItemZoznamPlynovych")
+        Me.BarButtonItemZoznamPlynovych.Id = 40
+        Me.BarButtonItemZoznamPlynovych.Name = "BarButtonItemZoznamPlynovych"
+        '
+        'uPanelGridZariadeniePlynove
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.Name = "uPanelGridZariadeniePlynove"
+        Me.SchovavatZalozku = True
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents BarButtonItemKartaPlynova As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemKartaPlynovaRozsirena As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemZoznamPlynovych As DevExpress.XtraBars.BarButtonItem
+End Class
+End Namespace

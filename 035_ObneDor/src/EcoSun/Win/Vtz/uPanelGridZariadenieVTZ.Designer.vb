@@ -1,0 +1,255 @@
+Namespace EcoSun.Win.Vtz
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class uPanelGridZariadenieVTZ
+    Inherits ObneDor.Fw.Win.uPanelGrid
+
+    'Control overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Control Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Control Designer
+    'It can be modified using the Control Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(uPanelGridZariadenieVTZ))
+        Me.BarGeneruj = New DevExpress.XtraBars.Bar()
+        Me.BarGenerovatPrehliadky = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarEditHladacik = New ObneDor.Fw.Win.bGridFilter()
+        Me.RepositoryItemTextEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit()
+        Me.BarHarmonogramRevizii = New DevExpress.XtraBars.BarButtonItem()
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemTextEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BarManagerGrid
+        '
+        Me.BarManagerGrid.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.BarGeneruj})
+        Me.BarManagerGrid.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarGenerovatPrehliadky, Me.BarEditHladacik, Me.BarHarmonogramRevizii})
+        Me.BarManagerGrid.MaxItemId = 44
+        Me.BarManagerGrid.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemTextEdit1})
+        '
+        'BarHlavny
+        '
+        Me.BarHlavny.DockRow = 0
+        Me.BarHlavny.OptionsBar.AllowQuickCustomization = False
+        Me.BarHlavny.OptionsBar.DisableClose = True
+        Me.BarHlavny.OptionsBar.DisableCustomization = True
+        Me.BarHlavny.OptionsBar.DrawBorder = False
+        Me.BarHlavny.OptionsBar.DrawDragBorder = False
+        Me.BarHlavny.OptionsBar.UseWholeRow = True
+        '
+        'BarStatic
+        '
+        Me.BarStatic.OptionsBar.AllowQuickCustomization = False
+        Me.BarStatic.OptionsBar.DrawBorder = False
+        Me.BarStatic.OptionsBar.DrawDragBorder = False
+        Me.BarStatic.OptionsBar.UseWholeRow = True
+        '
+        'GridControl
+        '
+        Me.GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip = CType(resources.GetObject("GridControl.EmbeddedNavigator.AllowHtmlTextInToolTip"), DevExpress.Utils.DefaultBoolean)
+        Me.GridControl.EmbeddedNavigator.Anchor = CType(resources.GetObject("GridControl.EmbeddedNavigator.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.GridControl.EmbeddedNavigator.BackgroundImageLayout = CType(resources.GetObject("GridControl.EmbeddedNavigator.BackgroundImageLayout"), System.Windows.Forms.ImageLayout)
+        Me.GridControl.EmbeddedNavigator.ImeMode = CType(resources.GetObject("GridControl.EmbeddedNavigator.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.GridControl.EmbeddedNavigator.TextLocation = CType(resources.GetObject("GridControl.EmbeddedNavigator.TextLocation"), DevExpress.XtraEditors.NavigatorButtonsTextLocation)
+        Me.GridControl.EmbeddedNavigator.ToolTipIconType = CType(resources.GetObject("GridControl.EmbeddedNavigator.ToolTipIconType"), DevExpress.Utils.ToolTipIconType)
+        resources.ApplyResources(Me.GridControl, "GridControl")
+        '
+        'BarButtonItemPohladyUlozitAktualny
+        '
+        Me.BarButtonItemPohladyUlozitAktualny.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPohladyUlozitAktualny.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'Bar2
+        '
+        Me.Bar2.DockRow = 1
+        Me.Bar2.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarEditHladacik)})
+        '
+        'BarSubItemTlac
+        '
+        Me.BarSubItemTlac.ImageOptions.Image = CType(resources.GetObject("BarSubItemTlac.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVyber1
+        '
+        Me.BarButtonItemVyber1.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVyber1.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemVyber1.ItemAppearance.Normal.FontStyleDelta = CType(resources.GetObject("BarButtonItemVyber1.ItemAppearance.Normal.FontStyleDelta"), System.Drawing.FontStyle)
+        Me.BarButtonItemVyber1.ItemAppearance.Normal.Options.UseFont = True
+        '
+        'BarSubItemZaznam
+        '
+        Me.BarSubItemZaznam.ImageOptions.Image = CType(resources.GetObject("BarSubItemZaznam.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarSubItemTabulka
+        '
+        Me.BarSubItemTabulka.ImageOptions.Image = CType(resources.GetObject("BarSubItemTabulka.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'GridView
+        '
+        Me.GridView.OptionsHint.ShowCellHints = False
+        Me.GridView.OptionsHint.ShowFooterHints = False
+        Me.GridView.OptionsView.ShowGroupPanel = False
+        '
+        'BarSubItemDalsie
+        '
+        Me.BarSubItemDalsie.ImageOptions.Image = CType(resources.GetObject("BarSubItemDalsie.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVymaz
+        '
+        Me.BarButtonItemVymaz.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVymaz.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemRefresh
+        '
+        Me.BarButtonItemRefresh.ImageOptions.Image = CType(resources.GetObject("BarButtonItemRefresh.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarCheckItemFilter
+        '
+        Me.BarCheckItemFilter.ImageOptions.Image = CType(resources.GetObject("BarCheckItemFilter.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemFind
+        '
+        Me.BarButtonItemFind.ImageOptions.Image = CType(resources.GetObject("BarButtonItemFind.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemNovy
+        '
+        Me.BarButtonItemNovy.ImageOptions.Image = CType(resources.GetObject("BarButtonItemNovy.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemOprava
+        '
+        Me.BarButtonItemOprava.ImageOptions.Image = CType(resources.GetObject("BarButtonItemOprava.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemPivot
+        '
+        Me.BarButtonItemPivot.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPivot.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemExportExcel
+        '
+        Me.BarButtonItemExportExcel.ImageOptions.Image = CType(resources.GetObject("BarButtonItemExportExcel.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemStromObjektu
+        '
+        Me.BarButtonItemStromObjektu.ImageOptions.Image = CType(resources.GetObject("BarButtonItemStromObjektu.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemHromadnaZmena
+        '
+        Me.BarButtonItemHromadnaZmena.ImageOptions.Image = CType(resources.GetObject("BarButtonItemHromadnaZmena.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemMail
+        '
+        Me.BarButtonItemMail.ImageOptions.Image = CType(resources.GetObject("BarButtonItemMail.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'barButtonItemCriteriaSetting
+        '
+        Me.barButtonItemCriteriaSetting.ImageOptions.Image = CType(resources.GetObject("barButtonItemCriteriaSetting.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemVlastnik
+        '
+        Me.BarButtonItemVlastnik.ImageOptions.Image = CType(resources.GetObject("BarButtonItemVlastnik.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemPrehladDatSnap
+        '
+        Me.BarButtonItemPrehladDatSnap.ImageOptions.Image = CType(resources.GetObject("BarButtonItemPrehladDatSnap.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemDash
+        '
+        Me.BarButtonItemDash.ImageOptions.Image = CType(resources.GetObject("BarButtonItemDash.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemDash.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemDash.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarButtonItemKategorie
+        '
+        Me.BarButtonItemKategorie.ImageOptions.Image = CType(resources.GetObject("BarButtonItemKategorie.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarButtonItemNastavenia
+        '
+        Me.BarButtonItemNastavenia.ImageOptions.Image = CType(resources.GetObject("BarButtonItemNastavenia.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarButtonItemNastavenia.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItemNastavenia.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'barEditItemSposob1
+        '
+        Me.barEditItemSposob1.ImageOptions.Image = CType(resources.GetObject("barEditItemSposob1.ImageOptions.Image"), System.Drawing.Image)
+        '
+        'BarSubItemFunkcieBase
+        '
+        Me.BarSubItemFunkcieBase.ImageOptions.Image = CType(resources.GetObject("BarSubItemFunkcieBase.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarSubItemFunkcieBase.ImageOptions.LargeImage = CType(resources.GetObject("BarSubItemFunkcieBase.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarCheckItemQuickSearch
+        '
+        Me.BarCheckItemQuickSearch.ImageOptions.Image = CType(resources.GetObject("BarCheckItemQuickSearch.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarCheckItemQuickSearch.ImageOptions.LargeImage = CType(resources.GetObject("BarCheckItemQuickSearch.ImageOptions.LargeImage"), System.Drawing.Image)
+        '
+        'BarGeneruj
+        '
+        Me.BarGeneruj.BarName = "BarGeneruj"
+        Me.BarGeneruj.DockCol = 1
+        Me.BarGeneruj.DockRow = 1
+        Me.BarGeneruj.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.BarGeneruj.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.BarGenerovatPrehliadky, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.BarHarmonogramRevizii)})
+        resources.ApplyResources(Me.BarGeneruj, "BarGeneruj")
+        Me.BarGeneruj.Visible = False
+        '
+        'BarGenerovatPrehliadky
+        '
+        resources.ApplyResources(Me.BarGenerovatPrehliadky, "BarGenerovatPrehliadky")
+        Me.BarGenerovatPrehliadky.Id = 36
+        Me.BarGenerovatPrehliadky.ImageOptions.Image = My.Resources.Resources.Execute
+        Me.BarGenerovatPrehliadky.Name = "BarGenerovatPrehliadky"
+        Me.BarGenerovatPrehliadky.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'BarEditHladacik
+        '
+        resources.ApplyResources(Me.BarEditHladacik, "BarEditHladacik")
+        Me.BarEditHladacik.Edit = Me.RepositoryItemTextEdit1
+        Me.BarEditHladacik.Id = 41
+        Me.BarEditHladacik.ItemClickFireMode = DevExpress.XtraBars.BarItemEventFireMode.Immediate
+        Me.BarEditHladacik.Name = "BarEditHladacik"
+        '
+        'RepositoryItemTextEdit1
+        '
+        resources.ApplyResources(Me.RepositoryItemTextEdit1, "RepositoryItemTextEdit1")
+        Me.RepositoryItemTextEdit1.Name = "RepositoryItemTextEdit1"
+        '
+        'BarHarmonogramRevizii
+        '
+        resources.ApplyResources(Me.BarHarmonogramRevizii, "BarHarmonogramRevizii")
+        Me.BarHarmonogramRevizii.Id = 43
+        Me.BarHarmonogramRevizii.ImageOptions.Image = CType(resources.GetObject("BarHarmonogramRevizii.ImageOptions.Image"), System.Drawing.Image)
+        Me.BarHarmonogramRevizii.ImageOptions.LargeImage = CType(resources.GetObject("BarHarmonogramRevizii.ImageOptions.LargeImage"), System.Drawing.Image)
+        Me.BarHarmonogramRevizii.Name = "BarHarmonogramRevizii"
+        Me.BarHarmonogramRevizii.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        '
+        'uPanelGridZariadenieVTZ
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.Name = "uPanelGridZariadenieVTZ"
+        CType(Me.BarManagerGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuMail, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BPopupMenuNovyCopy, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemTextEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents BarGeneruj As DevExpress.XtraBars.Bar
+    Friend WithEvents BarGenerovatPrehliadky As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarCiselnikDefinicii As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarEditHladacik As ObneDor.Fw.Win.bGridFilter
+    Friend WithEvents RepositoryItemTextEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents BarHarmonogramRevizii As DevExpress.XtraBars.BarButtonItem
+End Class
+End Namespace

@@ -1,0 +1,69 @@
+Partial Class EditMobilnaAplikaciaN
+    Inherits ObneDor.Fw.Win._frmEditDetail
+
+    Friend WithEvents BLayoutControl1 As bLayoutControl
+    Friend WithEvents BLayoutControlGroupMain As bLayoutControlGroup
+
+    Friend WithEvents BXtraTabControl1 As bXtraTabControl
+    Friend WithEvents BXtraTabPageVseobecne As bXtraTabPage
+    Friend WithEvents BXtraTabPageModuly As bXtraTabPage
+    Friend WithEvents BLayoutControlItem1Tabs As bLayoutControlItem
+
+    Friend WithEvents BXtraTabPageCesty As bXtraTabPage
+    Friend WithEvents BLayoutControl2 As bLayoutControl
+    Friend WithEvents BTextEditNazov As bTextEdit
+    Friend WithEvents BLayoutControlGroup1 As bLayoutControlGroup
+    Friend WithEvents BLayoutControlItem1 As bLayoutControlItem
+    Friend WithEvents BCheckEditZakazana As bCheckEdit
+    Friend WithEvents BLayoutControlItem2 As bLayoutControlItem
+    Friend WithEvents BTextEditPopis As bTextEdit
+    Friend WithEvents BLayoutControlItemPopis As bLayoutControlItem
+    Friend WithEvents BImageComboBoxEditTyp As bImageComboBoxEdit
+    Friend WithEvents BLayoutControlItemTyp As bLayoutControlItem
+    Friend WithEvents BEmptySpaceItem1 As bEmptySpaceItem
+    Friend WithEvents BTextEditVerzia As bTextEdit
+    Friend WithEvents BLayoutControlItemVerzia As bLayoutControlItem
+    Friend WithEvents BEmptySpaceItem2 As bEmptySpaceItem
+    Friend WithEvents BEmptySpaceItem3 As bEmptySpaceItem
+    Friend WithEvents BImageComboBoxEditPlatforma As bImageComboBoxEdit
+    Friend WithEvents BLayoutControlItemPlatforma As bLayoutControlItem
+    Friend WithEvents BTextEditGCM As bTextEdit
+    Friend WithEvents BLayoutControlItemGCM As bLayoutControlItem
+    Friend WithEvents UPanelGridMobilneZariadenia As uPanelGrid
+    Friend WithEvents BLayoutControlItem3 As bLayoutControlItem
+    Friend WithEvents BEmptySpaceItem4 As bEmptySpaceItem
+    Friend WithEvents BLayoutControl3 As bLayoutControl
+    Friend WithEvents BLayoutControlGroup2 As bLayoutControlGroup
+    Friend WithEvents BCheckEditMeranieCasu As bCheckEdit
+    Friend WithEvents BLayoutControlItem4 As bLayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents BCheckEditUdrzZariad As bCheckEdit
+    Friend WithEvents BLayoutControlItem5 As bLayoutControlItem
+    Friend WithEvents BCheckEditSpravaPripadov As bCheckEdit
+    Friend WithEvents BLayoutControlItem6 As bLayoutControlItem
+    Friend WithEvents BCheckEditVTZ As bCheckEdit
+    Friend WithEvents BLayoutControlItem7 As bLayoutControlItem
+    Friend WithEvents BLayoutControl4 As bLayoutControl
+    Friend WithEvents BLayoutControlGroup3 As bLayoutControlGroup
+    Friend WithEvents BEmptySpaceItem5 As bEmptySpaceItem
+    Friend WithEvents SimpleLabelItem1 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BTextEditServerWeb As bTextEdit
+    Friend WithEvents BLayoutControlItem8 As bLayoutControlItem
+    Friend WithEvents BSimpleButtonTestServerWeb As bSimpleButton
+    Friend WithEvents BLayoutControlItem9 As bLayoutControlItem
+    Friend WithEvents BTextEditServerLan As bTextEdit
+    Friend WithEvents BLayoutControlItem10 As bLayoutControlItem
+    Friend WithEvents BSimpleButtonTestServerLan As bSimpleButton
+    Friend WithEvents BLayoutControlItem11 As bLayoutControlItem
+    Friend WithEvents BEmptySpaceItem6 As bEmptySpaceItem
+    Friend WithEvents SimpleLabelItem2 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents BTextEditWcfDir As bTextEdit
+    Friend WithEvents BLayoutControlItem12 As bLayoutControlItem
+    Friend WithEvents BSimpleButtonLoadWcfDir As bSimpleButton
+    Friend WithEvents BLayoutControlItem13 As bLayoutControlItem
+    Friend WithEvents BSimpleButtonTestWcfDir As bSimpleButton
+    Friend WithEvents BLayoutControlItem14 As bLayoutControlItem
+    Friend WithEvents BTextEditApkDir As bTextEdit
+    Friend WithEvents BLayoutControlItem15 As bLayoutControlItem
+    Friend WithEvents BSimpleButtonTestApkDir As bSimpleButton
+End Class

@@ -1,0 +1,13 @@
+Partial Public Class MenuMain
+    Inherits UserControl
+
+    Private Sub InitializeComponent()
+        Me.SuspendLayout()
+        '
+        'MenuMain
+        '
+        Me.Name = "MenuMain"
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

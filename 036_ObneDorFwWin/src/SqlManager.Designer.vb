@@ -1,0 +1,55 @@
+Partial Class SqlManager
+    Inherits bXtraForm
+
+    Friend WithEvents btnStop As ToolStripButton
+    Friend WithEvents btnExplain As ToolStripButton
+    Friend WithEvents btnBegin As ToolStripButton
+    Friend WithEvents btnCommit As ToolStripButton
+    Friend WithEvents btnRollback As ToolStripButton
+    Friend WithEvents txtTimeout As ToolStripTextBox
+    Friend WithEvents txtLimit As ToolStripTextBox
+    Friend WithEvents Ponuky As MenuStrip
+    Friend WithEvents MenuSubor As ToolStripMenuItem
+    Friend WithEvents MenuEditor As ToolStripMenuItem
+    Friend WithEvents MenuData As ToolStripMenuItem
+    Friend WithEvents MenuSprava As ToolStripMenuItem
+    Friend WithEvents MenuDatabazy As ToolStripMenuItem
+    Friend WithEvents MenuNovaDatabaza As ToolStripMenuItem
+    Friend WithEvents MenuImportSql As ToolStripMenuItem
+    Friend WithEvents Databazy As ToolStripComboBox
+    Friend WithEvents GridDatabazy As bGridControl
+    Friend WithEvents ViewDatabazy As bGridView
+    Friend WithEvents Priebeh As ToolStripProgressBar
+    Friend WithEvents MenuExport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuCsv As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuXlsx As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuJson As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuInsert As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuPlnyCsv As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuUlozitAko As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuSnippet As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuPamatat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuVymazatHistoriu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuZbalit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuZatvorka As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFormat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuKomentar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuHladat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuDoplnit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuObnovit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuPredosle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuDalsie As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuPouzit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuZahodit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuNahlad As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuVymazat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuNull As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuSnapshot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuPorovnat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuZaloha As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuObnova As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuPrava As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuRefreshGrid As ToolStripMenuItem
+    Friend WithEvents Rozdelenie As SplitContainer
+End Class

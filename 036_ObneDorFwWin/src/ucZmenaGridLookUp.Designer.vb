@@ -1,0 +1,92 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ucZmenaGridLookUp
+    Inherits bCheckPlusEditor
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ucZmenaGridLookUp))
+        Me.bChkEdit = New ObneDor.Fw.Win.bCheckEdit()
+        Me.bLabel = New ObneDor.Fw.Win.bLabel()
+        Me.bLookUp = New ObneDor.Fw.Win.bGridLookUpEdit()
+        Me.GridLookUpEdit1View = New DevExpress.XtraGrid.Views.Grid.GridView()
+        CType(Me.bChkEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bLookUp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridLookUpEdit1View, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'bChkEdit
+        '
+        Me.bChkEdit.EnterIndex = 0
+        Me.bChkEdit.EnterMoveNextControl = True
+        Me.bChkEdit.EnterStop = False
+        Me.bChkEdit.HodnotaAutomatickyPamatat = False
+        resources.ApplyResources(Me.bChkEdit, "bChkEdit")
+        Me.bChkEdit.Name = "bChkEdit"
+        Me.bChkEdit.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
+        Me.bChkEdit.Properties.AppearanceDisabled.Options.UseForeColor = True
+        Me.bChkEdit.Properties.Caption = resources.GetString("bChkEdit.Properties.Caption")
+        '
+        'bLabel
+        '
+        Me.bLabel.AutoEllipsis = True
+        resources.ApplyResources(Me.bLabel, "bLabel")
+        Me.bLabel.Name = "bLabel"
+        '
+        'bLookUp
+        '
+        resources.ApplyResources(Me.bLookUp, "bLookUp")
+        Me.bLookUp.EditValueObject = Nothing
+        Me.bLookUp.EnterIndex = 0
+        Me.bLookUp.EnterStop = False
+        Me.bLookUp.HodnotaAutomatickyPamatat = False
+        Me.bLookUp.Name = "bLookUp"
+        Me.bLookUp.NoCriteriaAutoHodnota = False
+        Me.bLookUp.NoUpAndDown = False
+        Me.bLookUp.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
+        Me.bLookUp.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
+        Me.bLookUp.Properties.AppearanceDisabled.Options.UseForeColor = True
+        Me.bLookUp.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(CType(resources.GetObject("bLookUp.Properties.Buttons"), DevExpress.XtraEditors.Controls.ButtonPredefines))})
+        Me.bLookUp.Properties.NullText = resources.GetString("bLookUp.Properties.NullText")
+        Me.bLookUp.Properties.PopupView = Me.GridLookUpEdit1View
+        Me.bLookUp.VypniTriBodkyTlacitka = False
+        '
+        'GridLookUpEdit1View
+        '
+        Me.GridLookUpEdit1View.FocusRectStyle = CType(1, DevExpress.XtraGrid.Views.Grid.DrawFocusRectStyle)
+        Me.GridLookUpEdit1View.Name = "GridLookUpEdit1View"
+        Me.GridLookUpEdit1View.OptionsSelection.EnableAppearanceFocusedCell = False
+        Me.GridLookUpEdit1View.OptionsView.ShowGroupPanel = False
+        '
+        'ucZmenaGridLookUp
+        '
+        Me.Controls.Add(Me.bLabel)
+        Me.Controls.Add(Me.bChkEdit)
+        Me.Controls.Add(Me.bLookUp)
+        Me.Name = "ucZmenaGridLookUp"
+        resources.ApplyResources(Me, "$this")
+        CType(Me.bChkEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.bLookUp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridLookUpEdit1View, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Public WithEvents bChkEdit As bCheckEdit
+    Public WithEvents bLabel As bLabel
+    Public WithEvents bLookUp As bGridLookUpEdit
+    Friend WithEvents GridLookUpEdit1View As DevExpress.XtraGrid.Views.Grid.GridView
+End Class

@@ -1,0 +1,6 @@
+Imports DevExpress.Xpo
+
+Partial Public Class DefinicieSumRadkaCol
+    Inherits XPCustomObject
+
+End Class

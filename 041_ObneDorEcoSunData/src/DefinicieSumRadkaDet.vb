@@ -1,0 +1,6 @@
+Imports DevExpress.Xpo
+
+Partial Public Class DefinicieSumRadkaDet
+    Inherits XPCustomObject
+
+End Class

@@ -1,0 +1,6 @@
+Imports DevExpress.Xpo
+
+Partial Public Class DefinicieSumRadkaHead
+    Inherits XPCustomObject
+
+End Class

@@ -1,0 +1,602 @@
+Imports System.ComponentModel
+Imports ObneDor.Fw.Data
+
+''' <summary> Smer účtovných prípadov pre faktúry, pokladničné doklady, interné doklady, dobropisy, ... </summary>
+Public Enum eFunkcia
+    ''' <summary>
+    ''' The values are +1 and -1, so multiplying an amount by the numeric value applies the
+    ''' direction: 250 with Mínus gives -250. There is no 0 member, so an unset eFunkcia holds a
+    ''' value that is neither.
+    ''' </summary>
+    Plus = 1
+    Mínus = -1
+End Enum
+''' <summary> Smer účtovných prípadov pre položky pokladničných dokladov, banky (diskutabilné) </summary>
+Public Enum eFunkciaMJ
+    ''' <summary>
+    ''' Same +1/-1 pattern as eFunkcia. An unset value (0) is neither member.
+    ''' </summary>
+    Krát = 1
+    Deleno = -1
+End Enum
+''' <summary> Smer účtovných prípadov podľa príjem/výdaj </summary>
+Public Enum eJUPV
+    Neurčené = 0
+    Príjem = 1
+    Výdaj = 2
+End Enum
+''' <summary> 1. časť agendy účtovníctva - jednoduché účtovníctvo Pokladňa, Banka, Priebežná položka Ostatné (vrátane miezd), Sociálny fond </summary>
+Public Enum eJUagenda
+    <Description("Pokladňa")> Pokladna = 1
+    <Description("Banka")> Banka = 2
+    <Description("Iný príjem/iný výdaj")> InyPrijem_InyVydaj = 3
+    <Description("Priebežná položka")> PriebeznaPolozka = 4
+    <Description("Sociálny fond ")> SocialnyFond = 5
+End Enum
+''' <summary> 2. časť agendy účtovníctva - jednoduché účtovníctvo Pokladne, Banky, Priebežnej položky, Ostatné (vrátane miezd), Sociálny fond - účtovné pohyby </summary>
+Public Enum eJUpohyb
+    ''' <summary>
+    ''' Each value equals the number at the start of its description, 14 to 32. The entries from 40
+    ''' on have no number in their text.
+    ''' </summary>
+    <Description("14 Predaj tovaru")> PredajTovaru_14 = 14
+    <Description("15 Predaj výrobkov a služieb")> PredajVyrobkovAsluzieb_15 = 15
+    <Description("16 Iné povyšujúce")> InePovysujuce_16 = 16
+    <Description("18 Zásoby")> Zasoby_18 = 18
+    <Description("19 Služby")> Sluzby_19 = 19
+    <Description("20 Mzdy")> Mzdy_20 = 20
+    <Description("21 Platby do fondov")> PlatbyDoFondov_21 = 21
+    <Description("22 Ostatné výdavky")> OstatneVydavky_22 = 22
+    <Description("23 Tvorba sociálneho fondu")> TvorbaSocialnehoFondu_23 = 23
+    <Description("24 Zdanené pri zdroji zrážkou")> ZdanenePriZdrojiZrazkou_24 = 24
+    <Description("25 DPH")> DPH_25 = 25
+    <Description("26 Úvery, Dotácie, Dary, Vklady, iné")> UveryDotacieDaryVklady_26 = 26
+    <Description("27 Iný príjem")> SocialnyFondTvorba_27 = 27
+    <Description("28 Nákup investič. a finanč. majetku")> NakupInvesticFinancMajetku_28 = 28
+    <Description("29 Platba dane z príjmu")> PlatbaDaneZprijmu_29 = 29
+    <Description("30 Platba DPH")> PlatbaDPH_30 = 30
+    <Description("31 Os. spotreba, Dary, Rezerva, iné")> SpotrebaDaryRezerva_31 = 31
+    <Description("32 Sociálny fond - čerpanie")> SocialnyFondCerpanie_32 = 32
+    <Description("Priebežná položka")> PriebeznaPolozka = 40
+    <Description("Rozúčtovanie (rozdelenie) položky")> Rozuctovanie = 41
+    <Description("Sociálny fond nevykazovaný")> SocialnyFondNevykazovany = 42
+End Enum
+''' <summary> Šírka účtovnej osnovy </summary>
+Public Enum eJUTypLicApp
+    Firemná = 0
+    Neziskovka = 1
+End Enum
+Public Enum eImportVfpStav
+    Nič = 0
+    OK = 1
+    Chyba = 2
+    Prerusene = 3
+    Varovanie = 4
+End Enum
+Public Enum eFaSkl
+    FA = 1
+    SKL = 2
+    ''' <summary>
+    ''' Dual is declared last but has the value 0, so an unset eFaSkl holds Dual.
+    ''' </summary>
+    Dual = 0
+End Enum
+''' Položky účtovného dokladu sa generujú Hromadný (=nič), Po skladoch, Po dokladoch
+Public Enum eGenerSkladDoklad
+    <Description("Hromadný")> Hromadný = 0
+    ''' <summary>
+    ''' Implicit values follow on: PoSkladoch is 1 and PoDokladoch is 2. Inserting or reordering
+    ''' members renumbers the ones after them.
+    ''' </summary>
+    <Description("Po skladoch")> PoSkladoch
+    <Description("Po dokladoch")> PoDokladoch
+End Enum
+''' <summary> Zaokrúhľovacie rozdiely sa generujú Automaticky, Na účet </summary>
+Public Enum eGenerZaokRozdiely
+    <Description("Automaticky")> Automaticky = 0
+    ''' <summary>
+    ''' Implicitly 1.
+    ''' </summary>
+    <Description("Na účet")> NaÚčet
+End Enum
+''' <summary> Zber hodnôt z dph za obdobie, výber X </summary>
+Public Enum eGenerDPH
+    <Description("Za obdobie")> ZaObdobie = 0
+    ''' <summary>
+    ''' Implicitly 1.
+    ''' </summary>
+    <Description("Označené X")> OznacX
+End Enum
+Public Enum eDruhCeny
+    <Description("Bežná")> Bezna = 0
+    ''' <summary>
+    ''' Implicit values are Zlava 1, Vypredaj 2 and Novinka 3. Adding a member in between renumbers
+    ''' the rest.
+    ''' </summary>
+    <Description("Zľava")> Zlava
+    <Description("Výpredaj")> Vypredaj
+    <Description("Novinka")> Novinka
+End Enum
+
+''' <summary> Forma uhrady </summary>
+Public Enum eFormaUhrady
+    ''' <summary>
+    ''' PP has no explicit value, so it is 0 here, while eFormaUhradyOrg gives PP 1 and uses 0 for
+    ''' Nezadaná. Converting PP by number therefore yields Nezadaná. All other members have the same
+    ''' number in both enums.
+    ''' </summary>
+    <Description("Prevodný príkaz")> PP
+    <Description("Hotovosť")> HOT = 10
+    <Description("Dobierka")> DOB = 20
+    <Description("Interný doklad")> ID = 30
+    <Description("Zápočet")> ZAP = 40
+    <Description("Kurzový rozdiel")> KR = 50
+    <Description("Závierkový kurzový rozdiel")> ZKR = 51
+    <Description("Zúčt.pred.")> ZauctPreddavku = 60
+    <Description("Platobná karta")> PlatobnaKarta = 71
+    <Description("Inkaso")> Inkaso = 80
+    <Description("Online zaplatené")> OnlineZaplatene = 90
+    <Description("Online prevod na účet")> OnlinePrevodNaUcet = 91
+    Iná = 99
+End Enum
+Public Enum eFormaUhradyOrg
+    ''' <summary>
+    ''' 0 means no payment method was chosen. In eFormaUhrady the same 0 is PP.
+    ''' </summary>
+    <Description("Nezadaná")> Nezadaná = 0
+    <Description("Prevodný príkaz")> PP = 1
+    <Description("Hotovosť")> HOT = 10
+    <Description("Dobierka")> DOB = 20
+    <Description("Interný doklad")> ID = 30
+    <Description("Zápočet")> ZAP = 40
+    <Description("Kurzový rozdiel")> KR = 50
+    <Description("Závierkový kurzový rozdiel")> ZKR = 51
+    <Description("Zúčt.pred.")> ZauctPreddavku = 60
+    <Description("Platobná karta")> PlatobnaKarta = 71
+    <Description("Inkaso")> Inkaso = 80
+    <Description("Online zaplatené")> OnlineZaplatene = 90
+    <Description("Online prevod na účet")> OnlinePrevodNaUcet = 91
+    Iná = 99
+End Enum
+
+''' <summary> Hladina DPH v tabuľke </summary>
+Public Enum eDphTyp
+    Základná = 100
+    Znížená = 200
+    Nulová = 300
+End Enum
+
+''' <summary> Hladina DPH v tabuľke </summary>
+Public Enum eDphTyp1
+    ''' <summary>
+    ''' Shares 100/200/300 with eDphTyp, but the members at 100 and 200 have different names, so a
+    ''' numeric conversion maps Základná to Základná_Znížená.
+    ''' </summary>
+    Základná_Znížená = 100
+    Základná_Znížená_2 = 200
+    Nulová = 300
+End Enum
+
+''' <summary> Druh dokladu pre potreby elektronickej faktúry </summary>
+Public Enum eEfakturaTypDokladu
+    <Description("Neurčený")> Neurceny = 0
+    <Description("Faktúra")> Faktura = 1
+    <Description("Dobropis")> Dobropis = 2
+    <Description("Preddavok")> Preddavok = 3
+End Enum
+
+''' <summary> Výsledok pokusu pri práci s elektronickou fakturou </summary>
+Public Enum eEfakturaVysledokPokusu
+    NebolOdoslany = 0
+    PrijatyPostarom = 10
+    DefinitivneOdmietnuty = 20
+    VysledokNeznamy = 30
+    KonfliktIdempotencie = 40
+End Enum
+
+Public Enum eEfakturaStavOdoslaniaVE
+    <Description("Treba odoslať")> Odoslat = 0
+    <Description("Neodosiela sa")> Neodoslat = 1
+    <Description("Iná chyba")> Chyba = 6
+    <Description("Odoslaná")> Odoslana = 8
+    ''' <summary>
+    ''' Neodoslana (9) is the send-error state. Neodoslat (1) marks a document that is not sent at
+    ''' all.
+    ''' </summary>
+    <Description("Chyba pri odosielaní")> Neodoslana = 9
+End Enum
+
+''' <summary> Stav prijatia súboru z efakturačného portálu </summary>
+Public Enum eFakturaStavPrijatia
+    <Description("Nedefinovaný")> Nedefinovany = 0
+
+    ''' <summary>
+    ''' Receipt and validation states use the 100s and import states use the 200s. 0 is the only
+    ''' value outside these bands.
+    ''' </summary>
+    <Description("Prijatá")> Prijata = 100
+    <Description("Validácia úspešná")> ValidaciaUspesna = 110
+    <Description("Validácia neúspešná")> ValidaciaNeuspesna = 111
+    <Description("Duplicitná")> Duplicitna = 112
+
+    <Description("Pripravená na naimportovanie")> PripravenaNaNaimportovanie = 200
+    <Description("Neoprávnená")> Neopravnena = 201
+    <Description("Nebude sa importovať")> NebudeSaImportovat = 202
+    <Description("Importovanie zlyhalo")> ImportovanieZlyhalo = 203
+    <Description("Naimportovaná do faktúr")> Naimportovana = 204
+End Enum
+
+Public Enum eFakturaStavDorucenia
+    <Description("Nedefinovaný")> Nedefinovany = 0
+
+    ''' <summary>
+    ''' Pre-send and in-progress states are below 200, send failures run from 200 to 270, and states
+    ''' after handover to the provider run from 300 to 450. The gaps between values leave room to
+    ''' insert states without renumbering.
+    ''' </summary>
+    <Description("Pripravená na odoslanie")> PripravenaNaOdoslanie = 100
+    <Description("Nebude sa odosielať")> NebudeSaOdosielat = 150
+    <Description("Odosiela sa")> Odosielana = 175
+    <Description("Chyba validácie pred odosielaním")> ChybaValidaciePredOdoslielanim = 200
+    <Description("Chyba pri odoslaní")> ChybaOdoslania = 250
+    <Description("Definitívne odmietnutá ePoštárom")> DefinitivneOdmietnuta = 260
+    <Description("Výsledok odoslania nie je známy")> VysledokOdoslaniaNeznamy = 270
+
+    <Description("Odoslaná a prijatá poštárom")> OdoslanaAPrijataPostarom = 300
+    <Description("Údajne prijatá poštárom obchodného partnera")> <DescriptionEN("Reportedly received by the business partner's provider")> OdovzdanaObchodnemuPartnerovi = 350
+    <Description("Údajne prijatá obchodným partnerom")> <DescriptionEN("Reportedly received by the business partner")> PrijataObchodnymPartnerom = 400
+    <Description("Poštár oznámil chybu doručovania")> <DescriptionEN("Delivery failure reported by provider")> ChybaDorucovania = 450
+End Enum
+
+Public Enum eFakturacneObdobie
+    <Description("Mesačne")> <DescriptionEN("Monthly")> Mesacne = 0
+    <Description("Kvartálne")> <DescriptionEN("Quarterly")> Kvartalne = 1
+    <Description("Ročne")> <DescriptionEN("Yearly")> Rocne = 2
+    ''' <summary>
+    ''' Values do not grow with the period length: half-yearly is 3, after yearly at 2.
+    ''' </summary>
+    <Description("Polročne")> <DescriptionEN("Half-yearly")> Polrocne = 3
+    <Description("18 mesiacov")> <DescriptionEN("18 months")> Mesiacov18 = 4
+    <Description("24 mesiacov")> <DescriptionEN("24 months")> Mesiacov24 = 5
+End Enum
+
+Public Enum eEmailExp1
+    <Description("Nedefinovaný")> Nedefinovany = 0
+    <Description("Vyexpedovaný")> Vyexpedovany = 2
+    <Description("E-mail o expedícii odoslaný")> ExpediaciaOdoslany = 3
+    <Description("Fa vytvorená")> FaVytvorena = 4
+    <Description("E-mail s FA odoslaný")> PDFFaOdoslany = 5
+End Enum
+
+Public Enum eIsDocKarta
+    Prednastavené = 0
+    ''' <summary>
+    ''' Implicit values are 1 to 5 in declaration order, so reordering the members changes them.
+    ''' </summary>
+    SellersItemIdentification
+    CatalogueItemIdentification
+    SecondarySellersItemIdentification
+    TertiarySellersItemIdentification
+    BuyersItemIdentification
+End Enum
+
+Public Enum eIsDocHladanie
+    Prednastavené = 0
+    ''' <summary>
+    ''' Implicit values are 1 to 3 in declaration order.
+    ''' </summary>
+    KatalogoveCisloKartyPlusDodavatel
+    KatalogoveCislo
+    CisloKarty
+End Enum
+
+Public Enum eHladinaDPH
+    ''' <summary>
+    ''' Numbered 0 to 3, unlike eDphTyp's 100 to 300, so the two cannot be converted by number.
+    ''' </summary>
+    Nulová = 0
+    Znížená = 1
+    Znížená2 = 2
+    Základná = 3
+End Enum
+
+Public Enum eHistoriaCenyZdroj
+    PE = 1
+    VE = 2
+    Katalóg = 3
+    Karta = 4
+    Cenník = 5
+End Enum
+
+Public Enum eDovodVyradeniaESW
+    <Description("Neurčený")> Neurčený = 0
+    <Description("Zrušená firma")> ZrusenaFirma = 1
+    <Description("Nepoužívajú modul")> NepouzivajuModul = 2
+    <Description("Zmenili SW")> ZmeniliSW = 3
+    <Description("Neplatia UP")> NeplatiaUP = 4
+    <Description("Externé účto")> ExterneUcto = 8
+    <Description("Upgrade, prevod")> Upgrade = 9
+End Enum
+
+Public Enum eDruhPovoduNakupu
+    <Description("Nákup")> Nakup = 0
+    <Description("Neidentifikovaný počiatočný zostatok")> Pociatocny = 1
+    <Description("Iný príjem")> InyPrijem = 2
+    <Description("Nepokrytý počiatočný výdaj")> NepokrytyPociatocny = 3
+End Enum
+
+Public Enum eHBPredkontKreditDebet
+    <Description("Všetky čiastky")> VšetkyČiastky = 0
+    Kredit = 1
+    Debet = 2
+End Enum
+
+Public Enum eDppoDruhPriznania
+    Daňové_priznanie = 0
+    Opravné_daňové_priznanie = 1
+    Dodatočné_daňové_priznanie = 2
+End Enum
+
+Public Enum eFinstatKontrolaVysledok
+    ''' <summary>
+    ''' This value sits below Nedefinovany. An unset field reads as Nedefinovany (0), not as a
+    ''' denied request.
+    ''' </summary>
+    <Description("Prístup zamietnutý")> PristupZamietnuty = -1
+    <Description("Nedefinovaný")> Nedefinovany = 0
+    <Description("OK")> OK = 1
+    <Description("Neexistujúce IČO")> NeexistujuceICO = 2
+    <Description("Chybné IČDPH")> ChybaICDPH = 3
+    <Description("Chybný názov organizácie")> ChybaNazov = 4
+    <Description("Mimo Slovenska")> MimoSR = 5
+End Enum
+
+Public Enum eDruhPlatidla
+    <Description("Hotovosť")> Hotovost = 0
+    <Description("Platobná karta")> PlatobnaKarta = 1
+    <Description("Gastro lístok")> GastroListok = 2
+    <Description("Poukážka")> Poukazka = 3
+    <Description("Kupón")> Kupon = 4
+    <Description("QR kód")> QrKod = 5
+    ''' <summary>
+    ''' Kept at 91, apart from the 0 to 5 tender types.
+    ''' </summary>
+    <Description("Centové vyrovnanie")> CentoveVyrovnanie = 91
+End Enum
+
+Public Enum eEshopStavProduktu
+    <Description("Neexistuje")> Neexistuje = 0
+    <Description("Nový")> Novy = 1
+    <Description("Aktívny")> Aktivny = 2
+    <Description("Pasívny")> Pasivny = 3
+End Enum
+
+Public Enum eEfakturaPovinnostAutoVyhodnotenie
+    <Description("Odoslať")> Odoslat = 0
+    <Description("Neodoslať")> Neodoslat = 1
+    <Description("Nepodarilo sa určiť - radšej odoslať")> NieJeJasne_RadsejOdoslat = 2
+End Enum
+
+Public Enum eEfakturaPovinnostOdoslat
+    <Description("Rozhodnúť automaticky")> RozhodnutAutomaticky = 0
+    <Description("Neodoslať - odoslané inde")> Neodoslat_OdoslaneInde = 1
+    <Description("Neodoslať - určené používateľom")> Neodoslat_UrcenePouzivatelom = 2
+    <Description("Odoslať - určené používateľom")> Odoslat_UrcenePouzivatelom = 3
+End Enum
+
+Public Enum eDphVypocet
+    Zdola = 0
+    Zhora = 10
+    Nepočítať = 20
+    <Description("Zachovanie cien")> ZachovanieCien = 30
+    <Description("Zdola aj zhora")> ZdolaAjZhora = 40
+End Enum
+
+Public Enum eDmvZmenaSadzbyPreKategoriu
+    <Description("Žiadna")> Žiadna = -1
+    ''' <summary>
+    ''' Zakladna_sadzba is 0, so an unset field means the basic rate, not Žiadna (-1). Reductions
+    ''' take 1 to 9 and increases take 10 and 11.
+    ''' </summary>
+    <Description("Základná sadzba")> Zakladna_sadzba = 0
+    <Description("Zníženie 25%")> L_M_zníženie25 = 1
+    <Description("Zníženie 20%")> L_M_zníženie20 = 2
+    <Description("Zníženie 15%")> L_M_zníženie15 = 3
+    <Description("Zníženie 50%")> M_N_zníženie50 = 4
+    <Description("Zníženie 40%")> M_N_zníženie40 = 5
+    <Description("Zníženie 30%")> M_N_zníženie30 = 6
+    ''' <summary>
+    ''' Same description as L_M_zníženie20 (2), so only the member value tells the two apart.
+    ''' </summary>
+    <Description("Zníženie 20%")> M_N_zníženie20 = 7
+    <Description("Zníženie 10%")> M_N_zníženie10 = 8
+    <Description("Zníženie 60%")> O4_zníženie60 = 9
+    <Description("Zvýšenie 10%")> L_M_zvýšenie10 = 10
+    <Description("Zvýšenie 20%")> L_M_zvýšenie20 = 11
+End Enum
+
+Public Enum eDmvZmenaSadzbyPreKategoriu25
+    <Description("Základná sadzba")> Zakladna_sadzba = 0
+    ''' <summary>
+    ''' 10 and 11 match the same-named members of eDmvZmenaSadzbyPreKategoriu. 12 to 14 exist only
+    ''' here, and 0 is the only other value the two enums share.
+    ''' </summary>
+    <Description("Zvýšenie 10%")> L_M_zvýšenie10 = 10
+    <Description("Zvýšenie 20%")> L_M_zvýšenie20 = 11
+    <Description("Zvýšenie 30%")> L_M_zvýšenie30 = 12
+    <Description("Zvýšenie 40%")> L_M_zvýšenie40 = 13
+    <Description("Zvýšenie 50%")> L_M_zvýšenie50 = 14
+End Enum
+
+Public Enum eDnsCastVykazu
+    DanovaPovinnost = 1
+    VratenieDane = 2
+End Enum
+
+Public Enum eDnsDruhPriznania
+    Neurcene = 0
+    ''' <summary>
+    ''' The regular return is 1 here, with 0 left undetermined. eDppoDruhPriznania,
+    ''' eDpfoDruhPriznania and eDphVykazStav use 0 for the regular one, so these enums cannot be
+    ''' converted by number.
+    ''' </summary>
+    Riadne = 1
+    Opravne = 2
+    Dodatocne = 3
+End Enum
+
+Public Enum eDnsPostavenieOsoby
+    Neurcene = 0
+    Platitel = 1
+    Exporter = 2
+    OsobaPodlaPar11 = 3
+End Enum
+
+Public Enum eDochadzkaDruh
+    <Description("Príchod")> Príchod = 0
+    <Description("Odchod")> Odchod = 1
+End Enum
+
+Public Enum eDochadzkaTyp
+    <Description("Príchod/Odchod")> PrichodOdchod = 0
+    <Description("Mimo pracovisko (započítava sa do fondu PČ)")> MimoPracovisko = 1
+    <Description("Prerušenie (započítava sa do fondu PČ)")> Prerušenie = 2
+    <Description("Vylúčené (nezapočítava sa do fondu PČ)")> Vylúčené = 9
+End Enum
+
+Public Enum eDpdProduct
+    <DescriptionEN("None")> Nič = 0
+    <Description("DPD Classic")> <DescriptionEN("DPD Classic")> DPD_Classic = 1
+    <Description("DPD Guarantee")> <DescriptionEN("DPD Guarantee")> DPD_Guarantee = 2
+    <Description("DPD Home")> <DescriptionEN("DPD Home")> DPD_Home = 9
+    <Description("Parcelshop Delivery")> <DescriptionEN("Parcelshop Delivery")> Parcelshop_Delivery = 17
+End Enum
+
+Public Enum eDpdSluzba
+    <Description("DPD")> <DescriptionEN("DPD")> DPD = 0
+    <Description("DPD Shipper")> <DescriptionEN("DPD Shipper")> DPDShipper = 1
+End Enum
+
+Public Enum eDpdStavDoruceniaBalika
+    <Description("Consolidation")> Consolidation = 1
+    <Description("Inbound")> Inbound = 2
+    <Description("OutForDelivery")> OutForDelivery = 3
+    <Description("DriversReturn")> DriversReturn = 4
+    <Description("PickUp")> PickUp = 5
+    <Description("SystemReturn")> SystemReturn = 6
+    <Description("Warehouse")> Warehouse = 8
+    <Description("InboundException")> InboundException = 9
+    <Description("HubScan")> HubScan = 10
+    <Description("CustomsClearanceProcess")> CustomsClearanceProcess = 12
+    <Description("Delivered")> Delivered = 13
+    <Description("DeliveryAttemptNotSuccessful")> DeliveryAttemptNotSuccessful = 14
+    <Description("DriversPickUp")> DriversPickUp = 15
+    <Description("ExportImportCleared")> ExportImportCleared = 17
+    <Description("AdditionalInformation")> AdditionalInformation = 18
+    <Description("Loading")> Loading = 20
+    <Description("DeliveredToPickupPoint")> DeliveredToPickupPoint = 23
+    <Description("Neznámy")> Neznamy = 0
+End Enum
+
+Public Enum eDpfoDruhPriznania
+    Daňové_priznanie = 0
+    Opravné_daňové_priznanie = 1
+    Dodatočné_daňové_priznanie = 2
+End Enum
+
+Public Enum eDpfoSposobPlatby
+    Nič = 0
+    Poštovou_poukážkou = 1
+    Na_účet = 2
+    Na_účet_v_zahranici = 3
+End Enum
+
+Public Enum eDphCast
+    Základ = 1
+    DPH = 2
+End Enum
+
+Public Enum eDphPV
+    <Description("Daň na vstupe")> Daň_na_vstupe = 100
+    <Description("Daň na výstupe")> Daň_na_výstupe = 200
+End Enum
+
+Public Enum eDphPlatca
+    Mesačný = 0
+    Kvartálny = 1
+End Enum
+
+Public Enum eDphPlatitelDane
+    <Description("Platiteľ dane z pridanej hodnoty")> Platitel_dane = 0
+    <Description("Iná osoba registrovaná pre daň z pridanej hodnoty")> Ina_osoba = 1
+    <Description("Osoba povinná podať daňové priznanie podľa §78 ods.3,4 a 9 zákona")> Osoba_povinna = 2
+    <Description("Zdaniteľná osoba podľa §3 ods.5 zákona uplatňujúca odpočítanie dane")> Zdanitelna_osoba = 3
+    <Description("Daňový zástupca pri dovoze tovaru podľa §69a zákona")> Danovy_zastupca = 4
+    <Description("Daňový zástupca pri dovoze tovaru podľa §69aa zákona")> Danovy_zastupca69aa = 5
+End Enum
+
+Public Enum eDphRok
+    ''' <summary>
+    ''' The order is not chronological: the next year is 1 and the previous year is 2, so comparing
+    ''' values does not order years.
+    ''' </summary>
+    Aktuálny = 0
+    Nasledujuci = 1
+    Minuly = 2
+End Enum
+
+Public Enum eDphUroven
+    <Description("1")> Prvá = 1
+    <Description("2")> Druhá = 2
+End Enum
+
+Public Enum eDphVykazStav
+    Riadne = 0
+    Opravné = 1
+    Dodatočné = 2
+End Enum
+
+Public Enum eDphVypocetOP
+    <Description("Podľa typu dokladu")> <DescriptionEN("By document type")> Podľa_typu_dokladu = 0
+    ''' <summary>
+    ''' Zdola is 5 here but 0 in eDphVypocet, and 0 here means Podľa_typu_dokladu. Only Zhora (10)
+    ''' and ZdolaAjZhora (40) keep their meaning in a numeric conversion between the two enums.
+    ''' </summary>
+    <DescriptionEN("From bellow")> Zdola = 5
+    <DescriptionEN("From above")> Zhora = 10
+    <Description("Zdola aj zhora")> <DescriptionEN("From bellow and above")> ZdolaAjZhora = 40
+End Enum
+
+Public Enum eDppoSposobPlatby
+    Nič = 0
+    Poštovou_poukážkou = 1
+    Na_účet = 2
+End Enum
+
+Public Enum eDruhPrehladu
+    Riadny = 0
+    Opravný = 1
+End Enum
+
+Public Enum eDruhPrilohy
+    Nedefinova = 0
+    VykazPrace = 1
+    DodaciList = 2
+End Enum
+
+Public Enum eDruhVykazu
+    <Description("Účtovná závierka")> UctZav = 0
+    <Description("Cash flow")> CashFlow = 1
+    <Description("Vlastný výkaz")> Vlastny = 9
+End Enum
+
+Public Enum eMELVAVELTypLicApp
+    ECAV = 0
+    KC = 1
+End Enum
+
+Public Enum eEswKvartal
+    <Description("1")> Q1 = 1
+    <Description("2")> Q2 = 2
+    <Description("3")> Q3 = 3
+End Enum

@@ -1,0 +1,126 @@
+Imports System.ComponentModel
+Imports ObneDor.Fw.Data
+
+Partial Public Class FiscalEcoSun
+    Implements IDisposable
+
+    ''' <summary>
+    ''' Numeric values and display order are independent. OrderByValue sorts the list as
+    ''' Nedefinovany, Emulator, TaxIS, EFoxEKasa, ElcomEFox, FiskalProTX, FiskalProAndroid,
+    ''' BowaPegasFM. Reorder the list through OrderByValue, not by renumbering.
+    ''' </summary>
+    Public Enum eTypFiscal
+        <Description("Nedefinovaný")>
+        <OrderByValue(0)>
+        Nedefinovany = 0
+        <Description("Elcom EFox")>
+        <OrderByValue(4)>
+        ElcomEFox = 1
+        <Description("Bowa Pegas FM")>
+        <OrderByValue(7)>
+        BowaPegasFM = 2
+        <Description("Kaso TaxIS")>
+        <OrderByValue(2)>
+        TaxIS = 3
+        <Description("Elcom EFox eKasa")>
+        <OrderByValue(3)>
+        EFoxEKasa = 4
+        <Description("FiskalPRO TX (T6)")>
+        <OrderByValue(5)>
+        FiskalProTX = 5
+        <Description("FiskalPRO Android (N86)")>
+        <OrderByValue(6)>
+        FiskalProAndroid = 6
+        <Description("Emulátor")>
+        <OrderByValue(1)>
+        Emulator = 99
+    End Enum
+
+    Public Enum eEmulatorRezim
+        SK
+        CZ
+    End Enum
+
+    ''' <summary>
+    ''' Members without explicit values count from 0 in declaration order, so inserting one
+    ''' shifts every later value. Emulator stays 99, the same as eTypFiscal.Emulator.
+    ''' </summary>
+    Public Enum eTypDLL
+        EFoxTcp
+        EFoxComm
+        BowaComm
+        KasoTaxIS
+        EFoxEKasa
+        FiskalPro
+        Emulator = 99
+    End Enum
+
+    Public Enum eTypTerminal
+        <Description("Nedefinovaný")>
+        <OrderByValue(0)>
+        Nedefinovany = 0
+        <Description("AXASOFT")>
+        <OrderByValue(1)>
+        AXA = 1
+        <Description("Sonet ECR2")>
+        <OrderByValue(2)>
+        SonetECR2 = 2
+    End Enum
+
+    ''' <summary>
+    ''' The same names have different values here than in eTypEFoxEKasa, for example COM = 2 and
+    ''' LAN = 3. Convert between them by name, never by number.
+    ''' </summary>
+    Public Enum eTypEFox
+        <Description("Pripojenie pomocou FiServ")>
+        FiServ
+        <Description("Pripojené cez USB")>
+        USB
+        <Description("Pripojené cez COM")>
+        COM
+        <Description("Pripojené cez LAN")>
+        LAN
+    End Enum
+
+    Public Enum eTypEFoxEKasa
+        <Description("Pripojené cez USB")>
+        USB
+        <Description("Pripojené cez LAN")>
+        LAN
+        <Description("Pripojené cez COM")>
+        COM
+    End Enum
+
+    Public Enum eTypFiskalProTlaciaren
+        <Description("Interná")>
+        Interna
+        <Description("Extrerná - Epson TM20")>
+        ExtrernaEpsonTM20
+        <Description("Externá - Bixolon")>
+        ExtrernaBixolon
+        <Description("Externá - Epson TM88 IV")>
+        ExtrernaEpsonTM88IV
+    End Enum
+
+    Public Enum eTypEFoxTlaciaren
+        <Description("Termo")>
+        Termo
+        <Description("Ihličková")>
+        Ihlickova
+    End Enum
+
+    Public Enum eTypObrazovky
+        <Description("Klasická")>
+        Klasicka
+        <Description("Dotyková")>
+        Dotykova
+    End Enum
+
+    Public Enum eTypTaxIS
+        <Description("USB")>
+        USB
+        <Description("RAS (Rest Api Server)")>
+        RAS
+    End Enum
+
+End Class

@@ -1,0 +1,1047 @@
+Imports ObneDor.Fw.Data
+
+''' <summary>
+''' Members are not listed in value order: DL_EN is 5 and FA_ZM is 6. All of 0 to 11 are therefore
+''' taken, and a new member needs 12 or more.
+''' </summary>
+Public Enum eTypParamFADL
+    FA = 0
+    DL = 1
+    FA_EN = 2
+    FA_DE = 3
+    FA_HU = 4
+    FA_ZM = 6
+    FA_RO = 7
+    FA_CZ = 8
+    DL_EN = 5
+    DL_CZ = 9
+    DL_DE = 10
+    DL_HU = 11
+End Enum
+
+Public Enum eTypParamOPF
+    PF
+    OBJ
+End Enum
+
+''' <summary>
+''' VI takes 0 implicitly and PI is 1. The VI variants sit at 10 and 20, leaving 2 to 9 and 11 to 19
+''' free.
+''' </summary>
+Public Enum eTypParamInternyDoklad
+    VI
+    VIZapozocky = 10
+    VIVratenky = 20
+
+    PI = 1
+
+End Enum
+
+Public Enum eTypPripomienky
+    <System.ComponentModel.Description("Žiadna")>
+    Ziadna = 0
+    <System.ComponentModel.Description("Platnosť identifikačnej karty")>
+    PlatnostIK = 1
+    <System.ComponentModel.Description("Narodeniny")>
+    Narodeniny = 2
+End Enum
+
+Public Enum eTypZJO
+    Odplatne
+    Bezodplatne
+End Enum
+
+''' <summary>
+''' Values are integers, so 1.5 stop bits is stored as 15 and shown as "1.5" only through its
+''' Description. e1 and e2 keep their plain numbers.
+''' </summary>
+Public Enum eStopBits
+    <System.ComponentModel.Description("1")>
+    e1 = 1
+    <System.ComponentModel.Description("1.5")>
+    e1_5 = 15
+    <System.ComponentModel.Description("2")>
+    e2 = 2
+End Enum
+
+
+Public Enum eTypPolozkyVzajomnehoZapoctu
+    Ziadny = 0
+    FakturaVystavena = 1
+    FakturaDosla = 2
+End Enum
+
+Public Enum eTypPolozkyJednostrannehoZapoctu
+    <System.ComponentModel.Description("Žiadny")>
+    Ziadny = 0
+    <System.ComponentModel.Description("Faktúra")>
+    Faktura = 1
+    <System.ComponentModel.Description("Dobropis")>
+    Dobropis = 2
+    <System.ComponentModel.Description("Preuhradené")>
+    Preuhradene = 3
+    <System.ComponentModel.Description("Predfaktúra")>
+    Predfaktura = 4
+    <System.ComponentModel.Description("Predfaktúra2")>
+    Predfaktura2 = 5
+End Enum
+
+''' <summary>
+''' There are no explicit values: Ziadna is 0 through Daktela at 3, so inserting or reordering
+''' members shifts every later number. _2N has a leading underscore because an identifier cannot
+''' start with a digit.
+''' </summary>
+Public Enum eTypUstredne
+    <System.ComponentModel.Description("Žiadna")>
+    <ObneDor.Fw.Data.DescriptionEn("None")>
+    Ziadna
+    <System.ComponentModel.Description("2N")>
+    <ObneDor.Fw.Data.DescriptionEn("2N")>
+    _2N
+    <System.ComponentModel.Description("Yeastar")>
+    <ObneDor.Fw.Data.DescriptionEn("Yeastar")>
+    Yeastar
+    <System.ComponentModel.Description("Daktela")>
+    <ObneDor.Fw.Data.DescriptionEn("Daktela")>
+    Daktela
+End Enum
+
+Public Enum eTypOdberatela
+    <System.ComponentModel.Description("Organizácia")>
+    Organizacia = 0
+    <System.ComponentModel.Description("Skupina odberateľov")>
+    SkupinaOdberatelov = 1
+End Enum
+
+''' <summary>
+''' Each value is built from the name: first digit 1 for an H suffix, 2 for P and 3 for S, then the
+''' bank digits, then a two-digit sequence. For example, B7500_02P = 2 7500 02 = 2750002. The
+''' trailing pair does not always match the name (B8130_01S ends in 02), so look a value up rather
+''' than rebuilding it. The largest value, 351250000, still fits the default Integer underlying
+''' type.
+''' </summary>
+Public Enum eTypyHomeBank
+    B8130_01S = 3813002 'KB pracovný účet CZ + kurzovné EUR
+    B8130_01P = 2813001 'KB pracovný účet CZ + kurzovné EUR
+
+    B8050_01S = 3805002 ' KB Prevodný EUR, Fio
+    B8050_01P = 2805001 ' KB Prevodný EUR, Fio
+
+    B7500_01H = 1750001 ' KB Pas. Prev.
+    B7500_02H = 1750002 ' KB Pas. Prev.
+    B7500_01P = 2750001 ' KB Pasívny SKK
+    B7500_02P = 2750002 ' KB Pasívny SKK
+    B7500_01S = 3750001 ' KB Pasívny SKK
+
+    B8330_01S = 3833001 'Fio banka, a.s., Fio, a.s. - FX účet EUR
+    B8330_01P = 2833001 'Fio banka, a.s., Fio, a.s. - FX účet EUR
+    B8330_02P = 2833002 'Fio banka, a.s., Fio, a.s. - FX účet EUR
+
+    B7300_01S = 3730001 'ČSOB, prevádzkový účet krajinský. Slovenská republika, (EUR)
+    B7300_01P = 2730001 'ČSOB, prevádzkový účet krajinský. Slovenská republika, (EUR)
+
+    B8320_01S = 3832001 'Fio banka, Fio ú. EUR
+    B8320_01P = 2832001 'Fio banka, Fio ú. EUR
+    B8100_01S = 3810001 'Tatra Banka, a.s., Hlavný účet EUR
+    B8100_01P = 2810001 'Tatra Banka, a.s., Hlavný účet EUR
+
+    B8370_01S = 3837001 'Fio banka, a.s., Fio FRMK k.ú.
+    B8370_01P = 2837001 'Fio banka, a.s., Fio FRMK k.ú.
+
+    B5200_01H = 1520001 ' Banka KBC, a  Hotovostna
+    B5200_02H = 1520002 ' Banka KBC, v. Hotovostna
+    B5200_01S = 3520001 ' Banka KBC, a.s. "Krajinský účet"
+    B5200_01P = 2520001 ' Banka KBC, a.s. "Krajinský účet"
+    B5200_02P = 2520002 ' Banka KBC, a.s. "Krajinský účet"
+
+    B6500_01S = 3650001 ' Motoinvest, a.s. Hlavný účet
+    B6500_01P = 2650001 ' Motoinvest, a.s. Hlavný účet
+
+    B5600_01H = 1560001 ' Vúb, a.s., hotovosť
+    B5600_02H = 1560002 ' Vúb, a.s., hotovosť
+    B5600_01S = 3560001 ' Vúb, a.s., Krajinský účet
+    B5600_01P = 2560001 ' Vúb, a.s., Krajinský účet
+    B5600_02P = 2560001 ' Vúb, a.s., Krajinský účet
+
+    B0900_01H = 1090001
+    B0900_02H = 1090002
+    B0900_01S = 3090001 'tatra Banka
+    B0900_01P = 2090001 'tatra Banka
+    B0900_02P = 2090002 'tatra Banka
+    B3000_01S = 3300002 ''KB expres stanovený účet
+    B3000_01P = 2300001 ''KB expres stanovený účet
+
+    B1100_01H = 1110001 'SLSP hotovosť
+    B1100_02H = 1110002 'SLSP hotovosť
+    B1100_01P = 2110001 'SLSP krajinský účet
+    B1100_02P = 2110002 'SLSP krajinský účet
+    B1100_01S = 3110001 'SLSP krajinský účet
+    B1111_01S = 3111101 'SLSP krajinský účet
+
+    B1111_01P = 2111101 'SLSP krajinský účet
+    B1111_02P = 2111102 'SLSP krajinský účet
+
+    B3100_01S = 3310001 'Poštová Banka, a.s. - VÚPP
+    B3100_01P = 2310001 'Poštová Banka, a.s. - VÚPP
+    B0200_01H = 1020001 ' PB-hotovost
+    B0200_02H = 1020002 ' PB-hotovost
+    B0200_01P = 2020001 ' PB-hotovost
+    B0200_02P = 2020002 ' PB-hotovost
+    B0200_01S = 3020001 ' PB-hotovost
+
+    B5500_01S = 3550001 'Raiffeisen banka, a.s., UniKa+    
+    B5500_01P = 2550001 'Raiffeisen banka, a.s., UniKa+
+
+    B7910_01S = 3791001 'Fio banka, a.s., Fio ú. SK user's strategy FX
+    B7910_01P = 2791001 'Fio banka, a.s., Fio ú. SK user's strategy FX
+
+    B1090_01S = 3109001 'Prima banka Slovensko, a.s. - Business plus
+    B1090_01P = 2109001 'Prima banka Slovensko, a.s. - Business plus
+
+    B60000_01S = 36000001 'test
+    B60000_01P = 26000001 'test
+    B6678_01S = 3667802 'UniCredit Bank Czech Republic and Slovakia, a.s
+    B6678_01P = 2667801 'UniCredit Bank Czech Republic and Slovakia, a.s
+    B7814_01S = 3781402 'Sberbank Slovensko, a.s. - prevádzkový účet (PU) EUR
+    B7814_01P = 2781401 'Sberbank Slovensko, a.s. - prevádzkový účet (PU) EUR
+
+    B51250000S = 351250000 'SLSP Harmony
+    B51250000P = 251250000 'SLSP Harmony
+
+    B30750000S = 330750000 'Mobil Banka
+    B30750000P = 230750000 'Mobil Banka
+End Enum
+
+''' <summary>
+''' No member is 0, so a field of this type left at its default matches no named layout.
+''' </summary>
+Public Enum eTypyDphVykaz
+    DPHVyk2012 = 1
+    DPHVyk2021 = 2
+    DPHVyk2025 = 3      ' s Ov8
+End Enum
+
+
+''' <summary>
+''' Doklad takes 0 implicitly, and the collective kinds sit at 10 and 20. eTypZbernaPolozka uses the
+''' same layout.
+''' </summary>
+Public Enum eTypZbernyDoklad
+    Doklad
+    <System.ComponentModel.Description("Zberný DL")>
+    ZbernyDL = 10
+    <System.ComponentModel.Description("Zberná FA")>
+    ZbernaFA = 20
+End Enum
+
+Public Enum eTypZbernaPolozka
+    Polozka
+    SumarnaPolozka = 10
+    ZbernaPolozka = 20
+End Enum
+
+Public Enum eSuhrnnyVykazStav
+    Riadne = 0
+    Opravné = 1
+    Dodatočné = 2
+End Enum
+
+''' <summary>
+''' Only 1 and 2 equal the quoted code in their Description. Tovary has a blank code there and takes
+''' -1, so 0 has no member.
+''' </summary>
+Public Enum eSuhrnnyVykazKod
+    <System.ComponentModel.Description("' ' Tovary")>
+    Tovary = -1
+    <System.ComponentModel.Description("'1' TrojstrannýObchod")>
+    TrojstrannýObchod = 1
+    <System.ComponentModel.Description("'2' Služby")>
+    Služby = 2
+End Enum
+
+Public Enum eSuhrnnyPlatca
+    Mesačný = 0
+    Kvartálny = 1
+End Enum
+
+Public Enum eUdalost
+    <ObneDor.Fw.Data.DescriptionEn("Unknown")>
+    Neznáma = 0
+    <ObneDor.Fw.Data.DescriptionEn("Call")>
+    Hovor = 1
+    <ObneDor.Fw.Data.DescriptionEn("Ringing")>
+    Zvonenie = 2
+    <ObneDor.Fw.Data.DescriptionEn("Dialling")>
+    Vytáčanie = 3
+End Enum
+
+Public Enum eTypPostyVyber
+    <System.ComponentModel.Description("Prijatá")>
+    <ObneDor.Fw.Data.DescriptionEn("Received")>
+    Prijatá = 0
+    <System.ComponentModel.Description("Odoslaná")>
+    <ObneDor.Fw.Data.DescriptionEn("Sent")>
+    Odoslaná = 1
+    <System.ComponentModel.Description("Celá")>
+    <ObneDor.Fw.Data.DescriptionEn("All")>
+    Celá = 2
+End Enum
+
+Public Enum eTypPosty
+    <System.ComponentModel.Description("Prijatá")>
+    <ObneDor.Fw.Data.DescriptionEn("Received")>
+    Prijatá = 0
+    <System.ComponentModel.Description("Odoslaná")>
+    <ObneDor.Fw.Data.DescriptionEn("Sent")>
+    Odoslaná = 1
+End Enum
+
+Public Enum eTypDealZakaz
+    Partner = 0
+    <ObneDor.Fw.Data.DescriptionEn("Customer")>
+    Zákazník = 1
+End Enum
+
+Public Enum eTypFilterDatum
+    Všetky = 0
+    Aktuálny_deň = 1
+    Aktuálny_týždeň = 2
+    Aktuálny_mesiac = 3
+End Enum
+
+Public Enum eUctZavStav
+    Riadna = 0
+    Mimoriadna = 1
+    Priebežná = 2
+End Enum
+
+Public Enum eUZFOdruh
+    <System.ComponentModel.Description("Druh účtovnej závierky")>
+    UZ_riadna = 0
+    UZ_mimoriadna = 1
+    UZ_priebežná = 2
+End Enum
+
+Public Enum eUctZavTypDefinicie
+    UctZavierka2014 = 1
+    UctZavierka2014m = 2
+    UctZavierkaVFPp = 3
+    UctZavierkaVFPm = 4
+    UctZavierka2021CashFlow = 5
+    UctZavierka2021NUJ = 6
+End Enum
+
+''' <summary>
+''' Implicit values 0 to 4 put Súvaha at 1 and Výsledovka at 2, one above their numbers in
+''' eUctZavVykaz. Only Vlastný (3) and CashFlow (4) agree in both enums, so a plain cast between the
+''' two keeps the meaning for just those two.
+''' </summary>
+Public Enum eUctZavTyp
+    <System.ComponentModel.Description("Účtovná závierka")>
+    ÚčtovnáZávierka
+    Súvaha
+    Výsledovka
+    Vlastný
+    CashFlow
+End Enum
+
+''' <summary>
+''' Súvaha is 0 and Výsledovka is 1, and 2 has no member. Vlastný and CashFlow share their numbers
+''' with eUctZavTyp.
+''' </summary>
+Public Enum eUctZavVykaz
+    Súvaha
+    Výsledovka
+    Vlastný = 3
+    CashFlow = 4
+End Enum
+
+Public Enum eUctZavStrana
+    Rozdiel = 0
+    MD = 1
+    DL = 2
+End Enum
+
+''' <summary>
+''' Aktívny and Pasívny follow 0 as 1 and 2. Nákladový restarts at 5, so Výnosový, Podsúvahový and
+''' Začiatočný are 6, 7 and 8, and 3 and 4 are unused. Each Description holds the one- or two-letter
+''' type code.
+''' </summary>
+Public Enum eTypUctu
+    <System.ComponentModel.Description(" ")>
+    Nedefinovaný = 0
+    <System.ComponentModel.Description("A")>
+    Aktívny
+    <System.ComponentModel.Description("P")>
+    Pasívny
+    <System.ComponentModel.Description("N")>
+    Nákladový = 5
+    <System.ComponentModel.Description("V")>
+    Výnosový
+    <System.ComponentModel.Description("pS")>
+    Podsúvahový
+    <System.ComponentModel.Description("Z")>
+    Začiatočný
+End Enum
+
+Public Enum eUctZavNapocet
+    Zostatok = 0 'malá jendotka
+    Obraty = 1
+    <System.ComponentModel.Description("Má dať")>
+    MaDat = 2
+    Dal = 3
+    <System.ComponentModel.Description("Počiatočný stav k obdobiu")>
+    PociatocnyStav = 4
+End Enum
+
+
+Public Enum eTypKontroly
+    Ziadna = 0
+    ICDPH = 1
+    ICO = 2
+End Enum
+
+''' <summary>
+''' The sign gives the side and the size gives the source. Pohľadávky is 1 and Záväzky -1, and their
+''' advance-invoice forms are 2 and -2, so negating a value swaps receivable and liability.
+''' </summary>
+Public Enum eTypNorritec
+    <System.ComponentModel.Description("Žiadne")>
+    Žiadne = 0
+    <System.ComponentModel.Description("Pohľadávky")>
+    Pohľadávky = 1
+    <System.ComponentModel.Description("Záväzky")>
+    Záväzky = -1
+    <System.ComponentModel.Description("Pohľadávky z predfaktúr")>
+    PredfaktúryPohľadávky = 2
+    <System.ComponentModel.Description("Záväzky z predfaktúr")>
+    PredfaktúryZáväzky = -2
+End Enum
+
+Public Enum eTypUctZavJednotka
+    Malá
+    Veľká
+End Enum
+
+''' <summary>
+''' Implicit values give Aktíva 0, Pasíva 1, CashFlow 4, Náklady 5 and Výnosy 6. Values 2, 7 and 8
+''' have no member, and KontrolneCislo sits below them at -1.
+''' </summary>
+Public Enum eUctZavZaradenie
+    KontrolneCislo = -1
+    Aktíva
+    Pasíva
+    Výsledovka = 3
+    CashFlow
+    Náklady
+    Výnosy
+    HV = 9
+    Vlastný = 10
+End Enum
+
+Public Enum eUctZavStlpec
+    Nič = 0
+    Brutto = 1
+    Korekcia = 2
+End Enum
+
+''' <summary>
+''' Individuálna takes 3 implicitly, one above Premium. The same holds in every eTypLicencie enum,
+''' and eTypLicencieBI writes the 3 out. The levels are in ascending numeric order.
+''' </summary>
+Public Enum eTypLicencieFENREVEL
+    Start = 0
+    Standard = 1
+    Premium = 2
+    Individuálna
+End Enum
+
+Public Enum eTypLicencieMELVAVEL
+    Start = 0
+    Standard = 1
+    Premium = 2
+    Individuálna
+End Enum
+
+Public Enum eTypLicenciePU
+    Start = 0
+    Standard = 1
+    Premium = 2
+    Individuálna
+End Enum
+
+Public Enum eTypLicencieVTZ
+    Start = 0
+    Standard = 1
+    Premium = 2
+    Individuálna
+End Enum
+
+Public Enum eTypLicencieUTZ
+    Start = 0
+    Standard = 1
+    Premium = 2
+    Individuálna
+End Enum
+
+Public Enum eTypLicencieCMMS
+    Start = 0
+    Standard = 1
+    Premium = 2
+    Individuálna
+End Enum
+
+Public Enum eTypLicenciePam
+    Start = 0
+    Standard = 1
+    Premium = 2
+    Individuálna
+End Enum
+
+Public Enum eTypLicencieJU
+    Start = 0
+    Standard = 1
+    Premium = 2
+    Individuálna
+End Enum
+
+Public Enum eTypLicencieEsw
+    Start = 0
+    Standard = 1
+    Premium = 2
+    Individuálna
+End Enum
+
+
+Public Enum eTypLicencieCRM
+    Start = 0
+    Standard = 1
+    Premium = 2
+    Individuálna
+End Enum
+
+Public Enum eTypLicenciePRO
+    Start = 0
+    Standard = 1
+    Premium = 2
+    Individuálna
+End Enum
+
+Public Enum eTypLicencieSHOP
+    Start = 0
+    Standard = 1
+    Premium = 2
+    Individuálna
+End Enum
+
+Public Enum eTypLicencieESC
+    Start = 0
+    Standard = 1
+    Premium = 2
+    Individuálna
+End Enum
+
+Public Enum eTypLicencieBI
+    <ObneDor.Fw.Data.DescriptionEn("Start")>
+    Start = 0
+    <ObneDor.Fw.Data.DescriptionEn("Standard")>
+    Standard = 1
+    <ObneDor.Fw.Data.DescriptionEn("Premium")>
+    Premium = 2
+    <ObneDor.Fw.Data.DescriptionEn("Individual")>
+    Individuálna = 3
+End Enum
+
+
+''' <summary>
+''' Declaration order differs from value order: Projekt is 0 and Nič is -1. eTypPripaduStav uses the
+''' same numbers for 0 to 5, but -1 is Všetky there, so a cast between the two turns Nič into
+''' Všetky.
+''' </summary>
+Public Enum eTypPripadu
+    <System.ComponentModel.Description("Nič")>
+    <ObneDor.Fw.Data.DescriptionEn("None")>
+    Nič = -1
+    <System.ComponentModel.Description("Obchod")>
+    <ObneDor.Fw.Data.DescriptionEn("Business")>
+    Obchod = 1
+    <System.ComponentModel.Description("Servis")>
+    <ObneDor.Fw.Data.DescriptionEn("Service")>
+    Servis = 2
+    <System.ComponentModel.Description("Projekt")>
+    <ObneDor.Fw.Data.DescriptionEn("Project")>
+    Projekt = 0
+    <System.ComponentModel.Description("Schvaľovanie")>
+    <ObneDor.Fw.Data.DescriptionEn("Approving")>
+    Schvaľovanie = 3
+    <System.ComponentModel.Description("Zákazka")>
+    <ObneDor.Fw.Data.DescriptionEn("Order")>
+    Zákazka = 4
+    <System.ComponentModel.Description("Reklamácia")>
+    <ObneDor.Fw.Data.DescriptionEn("Complaint")>
+    Reklamácia = 5
+End Enum
+
+
+Public Enum eTypPripaduStav
+    <ObneDor.Fw.Data.DescriptionEn("Business")>
+    Obchod = 1
+    <ObneDor.Fw.Data.DescriptionEn("Service")>
+    Servis = 2
+    <ObneDor.Fw.Data.DescriptionEn("Project")>
+    Projekt = 0
+    <ObneDor.Fw.Data.DescriptionEn("Approving")>
+    Schvaľovanie = 3
+    <ObneDor.Fw.Data.DescriptionEn("Order")>
+    Zákazka = 4
+    <ObneDor.Fw.Data.DescriptionEn("Complaint")>
+    Reklamácia = 5
+    <ObneDor.Fw.Data.DescriptionEn("All")>
+    Všetky = -1
+End Enum
+
+''' <summary>
+''' Obchod 1 and Servis 2 match eTypPripadu, and the remaining member takes 0, as in eTypAkcie.
+''' </summary>
+Public Enum eTypSpisu
+    <System.ComponentModel.Description("Obchod")>
+    <ObneDor.Fw.Data.DescriptionEn("Business")>
+    Obchod = 1
+    <System.ComponentModel.Description("Servis")>
+    <ObneDor.Fw.Data.DescriptionEn("Service")>
+    Servis = 2
+    <System.ComponentModel.Description("Spis")>
+    <ObneDor.Fw.Data.DescriptionEn("Dossier")>
+    Spis = 0
+End Enum
+
+Public Enum eStavPrace
+    <ObneDor.Fw.Data.DescriptionEn("None")>
+    Nič = 0
+    <ObneDor.Fw.Data.DescriptionEn("Started")>
+    Začatá = 1
+    <ObneDor.Fw.Data.DescriptionEn("Completed")>
+    Vykonaná = 2
+End Enum
+
+Public Enum eTypPristupuZodpovedny
+    <ObneDor.Fw.Data.DescriptionEn("None")>
+    Nič = 0
+    <ObneDor.Fw.Data.DescriptionEn("Owner")>
+    Vlastník = 1
+    <ObneDor.Fw.Data.DescriptionEn("Responsible")>
+    Zodpovedný = 2
+    <ObneDor.Fw.Data.DescriptionEn("Other responsible person")>
+    ĎalšíZodpovedný = 3
+End Enum
+
+Public Enum eSuvisiaceKartyDoklady
+    <System.ComponentModel.Description("Všetky doklady")>
+    <ObneDor.Fw.Data.DescriptionEn("All documents")>
+    Vsetky = 0
+    <System.ComponentModel.Description("Výdaj (VE, VI, OBJD)")>
+    <ObneDor.Fw.Data.DescriptionEn("Picking (VE, VI, OBJD)")>
+    Vydaj = 1
+    <System.ComponentModel.Description("Výdaj externý (VE, OBJD)")>
+    <ObneDor.Fw.Data.DescriptionEn("External picking (VE, OBJD)")>
+    VydajExterny = 2
+End Enum
+
+Public Enum eTypReklamacie
+    <ObneDor.Fw.Data.DescriptionEn("Customers")>
+    Zákaznícka = 1
+    <ObneDor.Fw.Data.DescriptionEn("Suppliers")>
+    Dodávateľská = 2
+End Enum
+
+''' <summary>
+''' Only 0 and 20 are used.
+''' </summary>
+Public Enum eTypCm
+    <System.ComponentModel.Description("Zadávať domácu menu")>
+    ZadavatTuzemskuMenu = 0
+    <System.ComponentModel.Description("Zadávať cudziu menu")>
+    ZadavatCuzdiuMenu = 20
+End Enum
+
+''' <summary>
+''' Same sign convention as eTypNorritec: Príjem is 1, Výdaj -1, and Žiadna 0.
+''' </summary>
+Public Enum eTypPlatbySaldo
+    Žiadna = 0
+    Príjem = 1
+    Výdaj = -1
+End Enum
+
+''' <summary>
+''' The last three members take 3, 4 and 5 implicitly after Polozka.
+''' </summary>
+Public Enum eTypKontacie
+    Hlavicka = 0
+    DPH = 1
+    Polozka = 2
+    KorekciaDPH
+    KratenieDPH
+    KoeficientDPH
+End Enum
+
+Public Enum eTypDZ
+    Mail
+    SMS
+End Enum
+
+Public Enum eTypPlatby
+    <ObneDor.Fw.Data.DescriptionEn("Cash")>
+    Hotovosť = 0
+    <ObneDor.Fw.Data.DescriptionEn("Advance")>
+    Záloha = 1
+    <ObneDor.Fw.Data.DescriptionEn("Bank transfer")>
+    Prevod = 2
+End Enum
+
+Public Enum eTypHbZapis
+    Nic = 0
+    Tlac = 1
+    HomeBank = 2
+End Enum
+
+Public Enum eTypOdkialHbZapis
+    Nic = 0
+    Pam = 1
+    Oasis = 2
+    Ine = 3
+End Enum
+
+Public Enum eTypStavuProjektu
+    <ObneDor.Fw.Data.DescriptionEn("Not started")>
+    Nezahájený = 0
+    <ObneDor.Fw.Data.DescriptionEn("In progress")>
+    Prebieha = 1
+    <ObneDor.Fw.Data.DescriptionEn("Postponed")>
+    Odložený = 2
+    <ObneDor.Fw.Data.DescriptionEn("Completed")>
+    Dokončený = 3
+End Enum
+
+''' <summary>
+''' Telefón starts at 1, so the implicit members run up to Ine at 8, and 0 has no member.
+''' </summary>
+Public Enum eTypCisla
+    <ObneDor.Fw.Data.DescriptionEn("Phone")>
+    Telefón = 1
+    <ObneDor.Fw.Data.DescriptionEn("Mobile")>
+    Mobil
+    Fax
+    <ObneDor.Fw.Data.DescriptionEn("Mail")>
+    Mail
+    Skype
+    Messenger
+    ICQ
+    <ObneDor.Fw.Data.DescriptionEn("Other")>
+    Ine
+End Enum
+
+''' <summary>
+''' Iné is 9, which leaves 4 to 8 and 0 without a member.
+''' </summary>
+Public Enum eTypHovoru
+    <ObneDor.Fw.Data.DescriptionEn("Received")>
+    Prijaté = 1
+    <ObneDor.Fw.Data.DescriptionEn("Outgoing")>
+    Volané = 2
+    <ObneDor.Fw.Data.DescriptionEn("Missed")>
+    Zmeškané = 3
+    <ObneDor.Fw.Data.DescriptionEn("Other")>
+    Iné = 9
+End Enum
+
+Public Enum eTypHlasenia
+    <ObneDor.Fw.Data.DescriptionEn("Request")>
+    Požiadavka = 0
+    <ObneDor.Fw.Data.DescriptionEn("Failure")>
+    Porucha = 1
+    <ObneDor.Fw.Data.DescriptionEn("Breakdown")>
+    Havária = 2
+End Enum
+
+Public Enum eTypUdrzby
+    <ObneDor.Fw.Data.DescriptionEn("Planned")>
+    Plánovaná = 0
+    <ObneDor.Fw.Data.DescriptionEn("Unplanned")>
+    Neplánovaná = 1
+    <ObneDor.Fw.Data.DescriptionEn("Predictive")>
+    Prediktívna = 2
+End Enum
+
+Public Enum eTypAkcie
+    <ObneDor.Fw.Data.DescriptionEn("Business")>
+    Obchod = 1
+    <ObneDor.Fw.Data.DescriptionEn("Service")>
+    Servis = 2
+    <ObneDor.Fw.Data.DescriptionEn("Action")>
+    Akcia = 0
+End Enum
+
+''' <summary>
+''' States start at 1, so a default of 0 is not one of the listed states.
+''' </summary>
+Public Enum eStavSchvalovania
+    <ObneDor.Fw.Data.DescriptionEn("Not entered")>
+    Nezadané = 1
+    <ObneDor.Fw.Data.DescriptionEn("In progress")>
+    Prebieha = 2
+    <ObneDor.Fw.Data.DescriptionEn("Approved")>
+    Schválené = 3
+    <ObneDor.Fw.Data.DescriptionEn("Rejected")>
+    Odmietnuté = 4
+    <System.ComponentModel.Description("Finálne schválené")>
+    <ObneDor.Fw.Data.DescriptionEn("Finally approved")>
+    Finálne_schválené = 5
+End Enum
+
+Public Enum eTlacDaumuNaTlacovke
+    <ObneDor.Fw.Data.DescriptionEn("Current")>
+    Aktuálny
+    <ObneDor.Fw.Data.DescriptionEn("None")>
+    Žiadny
+    <ObneDor.Fw.Data.DescriptionEn("Custom")>
+    Vlastný
+End Enum
+
+Public Enum eTypOdmeny
+    <ObneDor.Fw.Data.DescriptionEn("Percentage-based")>
+    Podielová = 0
+    <ObneDor.Fw.Data.DescriptionEn("Flat-rate")>
+    Paušálna = 1
+    <ObneDor.Fw.Data.DescriptionEn("Combined")>
+    Kombinovaná = 2
+End Enum
+
+''' <summary>
+''' No member is 0, so the default value names no layout. Values rise by one per layout, and the
+''' next free one is 7.
+''' </summary>
+Public Enum eTypKontrolnyVykaz
+    KontrolnyVyk2014 = 1
+    KontrolnyVyk2016 = 2
+    KontrolnyVyk2016v3 = 3  ' zmena hlavicky
+    KontrolnyVyk2023 = 4
+    KontrolnyVyk2023v2 = 5  ' 26E
+    KontrolnyVyk2023v3 = 6  ' s tabulkou DO
+End Enum
+
+Public Enum eTypCenyMJPV
+    BezDPH = 0
+    SDPH = 1
+End Enum
+
+
+Public Enum eTypVyslednehoDokladu
+    InternyVydaj = 0
+    InternyVydaj_Prebytok = 1
+    InternyVydaj_Manko
+End Enum
+
+Public Enum eTypUkolovehoListka
+    <System.ComponentModel.Description("Štandardný")>
+    Standardny
+    <System.ComponentModel.Description("Vypĺňaný skenovaním popri vyrábaní v reálnom čase")>
+    SkenovanyPopriVyrabaniVRealnomCase
+End Enum
+
+Public Enum eTypZlavy
+    <System.ComponentModel.Description("Tovarová skupina")>
+    TovarovaSkupina = 0
+    <System.ComponentModel.Description("Katalóg")>
+    Katalog = 1
+End Enum
+''' <summary>
+''' Listing order is not value order, since 80 is listed second. The gaps leave free values, for
+''' example 30 between ZvysenieCeny and Vyradenie.
+''' </summary>
+Public Enum eTypPohybuMajetok
+
+    <System.ComponentModel.Description("Zaradenie majetku do odpisovania")>
+    Zaradenie = 10
+    <System.ComponentModel.Description("Zaradenie odpisovaneho majetku")>
+    ZaradenieOdpisovanehoMajetku = 80
+    <System.ComponentModel.Description("Zvýšenie obstarávacej ceny majetku")>
+    ZvysenieCeny = 20
+    <System.ComponentModel.Description("Vyradenie majetku z odpisovania")>
+    Vyradenie = 40
+    <System.ComponentModel.Description("Čiastočné vyradenie majetku z odpisovania")>
+    CiastocneVyradenie = 50
+    <System.ComponentModel.Description("Zníženie obstarávacej ceny majetku")>
+    ZnizenieCeny = 90
+    <System.ComponentModel.Description("Zmrazenie ročného odpisu")>
+    ZmrazenieRocnehoOdpisu = 110
+    <System.ComponentModel.Description("Predĺženie odpisovania")>
+    PredlzenieOdpisovania = 120
+    <System.ComponentModel.Description("Zmena odpisovej skupiny")>
+    ZmenaOdpisovejSkupiny = 200
+    <System.ComponentModel.Description("Zmena spôsobu odpisovania")>
+    ZmenaSposobuOdpisovania = 210
+    <System.ComponentModel.Description("Tvorba opravnej položky k majetku")>
+    TvorbaOpravnejPolozky = 300
+    <System.ComponentModel.Description("Zrušenie opravnej položky k majetku")>
+    ZrusenieOpravnejPolozky = 310
+End Enum
+
+Public Enum eTypVycisleniaSpisu
+    <ObneDor.Fw.Data.DescriptionEn("Tariff")>
+    Tarifny = 0
+    <ObneDor.Fw.Data.DescriptionEn("Hourly")>
+    Hodinovy = 1
+    <ObneDor.Fw.Data.DescriptionEn("Flat-rate")>
+    Paušalny = 2
+End Enum
+
+Public Enum eTypAktivaciaOdpoved
+    Žiadosť = 0
+    Kľúč = 1
+    Text = 2
+    Prevzal
+End Enum
+
+Public Enum eTypZmeny
+    Ranná = 0
+    Poobedná = 1
+    Nočná = 2
+End Enum
+
+Public Enum eTypRegMailing
+    Null = 0
+    Registrované = 1
+    Potvrdenie = 2
+End Enum
+
+Public Enum eTypUpomienky
+    <System.ComponentModel.Description("Prvá upomienka")>
+    Prva = 0
+    <System.ComponentModel.Description("Druhá upomienka")>
+    Druha = 1
+    <System.ComponentModel.Description("Pokus o zmier")>
+    PokusZmier = 2
+    <System.ComponentModel.Description("Právnik")>
+    Pravnik = 3
+    <System.ComponentModel.Description("Upomienka podľa zákaziek")>
+    PodlaZakaziek = 4
+End Enum
+
+Public Enum eTypPreVykazSD
+    <System.ComponentModel.Description("Nezaradené")>
+    Nezaradene = 0
+    <System.ComponentModel.Description("Lieh")>
+    Lieh = 1
+    <System.ComponentModel.Description("Pivo")>
+    Pivo = 2
+    <System.ComponentModel.Description("Víno")>
+    Vino = 3
+    <System.ComponentModel.Description("Cigarety")>
+    Cigarety = 4
+    <System.ComponentModel.Description("Cigary, Cigarky, Tabak")>
+    CigaryCigarkyTabak = 5
+End Enum
+
+Public Enum eTypPreDSN
+    <System.ComponentModel.Description("Vlastné výrobky")>
+    VlastneVyrobky = 0
+    <System.ComponentModel.Description("Dovoz")>
+    Dovoz = 1
+End Enum
+
+''' <summary>
+''' Materiál and Výrobok follow Tovar as 1 and 2. The rest jump to 10, 20, 30 and 31, with Ine at
+''' -1.
+''' </summary>
+Public Enum eTypKarty
+    Ine = -1
+    Tovar = 0
+    Materiál
+    Výrobok
+    Obal = 10
+    Komis = 20
+    Neskladová = 30
+    Sada = 31
+End Enum
+
+Public Enum eTypMJ
+    MJ = 0
+    Balenie = 1
+    <System.ComponentModel.Description("Obal oddeliteľný")>
+    ObalOddeliteľný = 2
+    <System.ComponentModel.Description("Obal neoddeliteľný")>
+    ObalNeoddeliteľný = 3
+End Enum
+
+Public Enum eTypMJPV
+    PrijmovaMJ = 0
+    VydajovaMJ = 1
+End Enum
+
+Public Enum eTriedeniePolozieDokladu
+    <System.ComponentModel.Description("Poradové číslo")>
+    PorCislo = 0
+    <System.ComponentModel.Description("Číslo tovaru")>
+    CisloTovaru = 1
+    <System.ComponentModel.Description("Názov tovaru")>
+    NazovTovaru = 2
+End Enum
+
+Public Enum eTypKontaktInfo
+    Telefon
+    Eamil
+    Adresa
+End Enum
+
+Public Enum eTypUcastnika
+    Osoba = 0
+    Užívateľ = 1
+End Enum
+
+''' <summary>
+''' Values step in fifties or tens by group. Each Description holds the short code shown, with ALL
+''' shown as "Všeobecný" and OD_PFV and OV_PFD shown without underscores.
+''' </summary>
+Public Enum eTpoh
+    <System.ComponentModel.Description("Všeobecný")>
+    ALL = 0
+    <System.ComponentModel.Description("PS")>
+    PS = 1
+    <System.ComponentModel.Description("PE")>
+    PE = 100
+    <System.ComponentModel.Description("PI")>
+    PI = 150
+    <System.ComponentModel.Description("VE")>
+    VE = 200
+    <System.ComponentModel.Description("VI")>
+    VI = 250
+    <System.ComponentModel.Description("SHOP")>
+    SHOP = 290
+    <System.ComponentModel.Description("PDFD")>
+    PDFD = 300
+    <System.ComponentModel.Description("PDFV")>
+    PDFV = 350
+    <System.ComponentModel.Description("ODPFV")>
+    OD_PFV = 400
+    <System.ComponentModel.Description("OVPFD")>
+    OV_PFD = 450
+    <System.ComponentModel.Description("CP")>
+    CP = 500
+    <System.ComponentModel.Description("CD")>
+    CD = 550
+    <System.ComponentModel.Description("INV")>
+    INV = 600
+    <System.ComponentModel.Description("SZ")>
+    SZ = 610
+    <System.ComponentModel.Description("VP")>
+    VP = 620
+    <System.ComponentModel.Description("CSP")>
+    CSP = 630
+    <System.ComponentModel.Description("CSV")>
+    CSV = 640
+    <System.ComponentModel.Description("PPD")>
+    PPD = 700
+    <System.ComponentModel.Description("VPD")>
+    VPD = 710
+End Enum

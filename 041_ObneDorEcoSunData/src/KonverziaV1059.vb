@@ -1,0 +1,70 @@
+Imports DevExpress.XtraEditors.DXErrorProvider
+Imports ObneDor.Fw.Data
+
+''' <summary>
+''' Upgrade step that converts case category and subcategory names and workflow action comments.
+''' </summary>
+Public Class KonverziaV1059
+    Inherits KonverzBase
+
+
+    Sub New(ByVal lAplikaciaData As AplikaciaData)
+        MyBase.New(lAplikaciaData)
+    End Sub
+
+    Public Overrides Sub InicializaciaPravidiel()
+
+        MyBase.InicializaciaPravidiel()
+
+        If (Pravidla.Count = 0) Then
+            PridajPravidlo(New KonverznePravidloZmena1(oAplikaciaData), Me)
+        End If
+
+
+    End Sub
+
+#Region "Implementacne Pravidla"
+
+
+    Public Class KonverznePravidloZmena1
+
+        Inherits KonverznePravidlo
+
+        Sub New(ByVal lAplikaciaData As AplikaciaData)
+
+            MyBase.New(lAplikaciaData)
+
+            Druh = eDruhKonverzie.ZmenaKodu
+            Sprava = String.Format(My.Resources.Resources.Konverzia_na_tabulke_0_neprebe, KonvertorName)
+            TypChyby = ErrorType.Critical
+
+        End Sub
+
+        Public Overrides Function Validacia() As Boolean
+
+            Return True
+
+        End Function
+
+        Public Overrides Function Konvertuj() As Boolean
+            Dim L_Vysledok As Boolean = False
+
+            ' All three conversions run. The first two results are overwritten by the last one.
+            If KonvertujPoleNadrocna(GetType(tKategoriaPripadu), "Nazov") Then L_Vysledok = True
+            If KonvertujPoleNadrocna(GetType(tPodKategoriaPripadu), "Nazov") Then L_Vysledok = True
+            ' Only the tWfsUkon.Komentar conversion decides the returned value.
+            If KonvertujPoleNadrocna(GetType(tWfsUkon), "Komentar") Then
+                L_Vysledok = True
+            Else
+                L_Vysledok = False
+            End If
+
+            Return L_Vysledok
+
+        End Function
+
+    End Class
+
+#End Region
+
+End Class

@@ -1,0 +1,47 @@
+Imports ObneDor.Fw.Data
+
+Partial Public Class KonverziaV1470
+    Inherits KonverzBase
+
+    Public Sub New(ByVal lAplikaciaData As AplikaciaData)
+        MyBase.New(lAplikaciaData)
+    End Sub
+
+    ''' <summary>
+    ''' Registration happens only when the list is empty after the base call, so a second call
+    ''' adds nothing.
+    ''' </summary>
+    Public Overrides Sub InicializaciaPravidiel()
+        MyBase.InicializaciaPravidiel()
+        If Pravidla.Count = 0 Then
+            PridajPravidlo(New KonverznePravidloZmena1(oAplikaciaData), Me)
+        End If
+    End Sub
+
+#Region "1. Zmena na CisloPovodnejFA"
+    Public Class KonverznePravidloZmena1
+        Inherits KonverznePravidlo
+
+        Public Sub New(ByVal lAplikaciaData As AplikaciaData)
+            MyBase.New(lAplikaciaData)
+            Druh = eDruhKonverzie.KonverziaUpgrade
+            Sprava = String.Format(My.Resources.Resources.Konverzia_na_tabulke_0_neprebe, KonvertorName)
+            TypChyby = DevExpress.XtraEditors.DXErrorProvider.DXErrorProvider.ErrorType.Critical
+        End Sub
+
+        Public Overrides Function Validacia() As Boolean
+            Return True
+        End Function
+
+        ''' <summary>
+        ''' This field goes to KonvertujPoleRocna, not KonvertujPoleNadrocna; True is returned
+        ''' whatever that call reports.
+        ''' </summary>
+        Public Overrides Function Konvertuj() As Boolean
+            KonvertujPoleRocna(GetType(tDokladFS), "CisloPovodnejFA")
+            Return True
+        End Function
+    End Class
+#End Region
+
+End Class

@@ -1,0 +1,16 @@
+Imports ObneDor.EcoSun.Data
+Namespace Global.ObneDor.SelneRix.Data
+Partial Public Class VelviVikRennolor
+    Inherits UctZavierka
+
+#Region "Vytvorenie riadkov do zavierky"
+
+    Private Sub VytvorRiadky1()
+
+    End Sub
+
+
+#End Region
+
+End Class
+End Namespace

@@ -1,0 +1,13 @@
+Imports ObneDor.EcoSun.Data
+Imports System.Linq.Expressions
+Imports DevExpress.Xpo
+Imports ObneDor.SelneRix.Base
+Imports ObneDor.Fw.Data
+Namespace Global.ObneDor.SelneRix.Data
+
+Partial Public Class tPenaznyDennik
+    Inherits XpoSelneRixRocna
+    Implements iPolSaldo
+
+End Class
+End Namespace

@@ -1,0 +1,6 @@
+Imports DevExpress.Xpo
+Imports ObneDor.Fw.Data
+
+Partial Public Class UhradaFakturDOK
+    Inherits FwObject
+End Class

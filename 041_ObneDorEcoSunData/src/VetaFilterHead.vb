@@ -1,0 +1,6 @@
+Imports DevExpress.Xpo
+
+Partial Public Class VetaFilterHead
+    Inherits XPCustomObject
+
+End Class

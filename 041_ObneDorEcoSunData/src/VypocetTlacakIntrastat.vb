@@ -1,0 +1,5 @@
+''' <summary>
+''' Vypocet pre Tlaciar tlacakIntrastat
+''' </summary>
+Public Class VypocetTlacakIntrastat
+End Class

@@ -1,0 +1,43 @@
+Imports System.ComponentModel
+
+''' <summary>
+''' Rozuctovanie = 0 is the default of an unset field.
+''' </summary>
+Public Enum eJUprijmyVydavky
+    <Description("Rozúčtovanie (rozdelenie) položky")> Rozuctovanie = 0
+    <Description("Výdavky neodpočitateľné od základu dane")> VydavkyNeodpocitatelneOdZakladuDane = 1
+    <Description("Výdavky odpočitateľné od základu dane")> VydavkyOdpocitatelneOdZakladuDane = 2
+    <Description("Príjmy nezvyšujúce základ dane")> PrijmyNezvysujuceZakladDane = 3
+    <Description("Príjmy zvyšujúce základ dane")> PrijmyZvysujuceZakladDane = 4
+    <Description("Priebežná položka")> PriebeznaPolozka = 5
+    <Description("Sociálny fond nevykazovaný")> SocialnyFondNevykazovany = 6
+End Enum
+
+''' <summary>
+''' Nepocitat is 4, so values 2 and 3 have no member. Keep explicit numbers when adding members,
+''' so that existing values stay unchanged.
+''' </summary>
+Public Enum eJuSposobVypoctuDPH
+    <Description("Štandardný")> Standardny = 0
+    <Description("Dopočítať základ")> DopocitatZaklad = 1
+    <Description("Manuálny - neprepočítať")> Nepocitat = 4
+End Enum
+
+''' <summary>
+''' Uplatniť = 0, so an unset field means the VAT is claimed.
+''' </summary>
+Public Enum eJuUplatnenieDPH
+    <Description("Uplatniť")> Uplatniť = 0
+    <Description("Neuplatnená v PD")> Neuplatnená_v_PD = 1
+    <Description("Nie je DPH")> NieJeDPH = 2
+End Enum
+
+Public Enum eJuPoradieRozuctovaniaUhrad
+    <Description("Pomerne")> Pomerne = 0
+    <Description("Najskôr DPH, potom základ")> NajskorDPH = 1
+End Enum
+
+Public Enum eJuVypocetRozuctovaniaUhrad
+    <Description("Pôvodný výpočet")> Povodny = 0
+    <Description("Výpočet s evidenciou preplatku")> Novy = 1
+End Enum

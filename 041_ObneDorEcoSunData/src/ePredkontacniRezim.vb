@@ -1,0 +1,33 @@
+Imports System.ComponentModel
+
+Public Enum eKohoPredkontovat
+	DL
+	FADL
+	FA
+End Enum
+
+''' <summary>
+''' Všetky is -1, kept apart from the level values 100 and 200.
+''' </summary>
+Public Enum ePredkontHlavPol
+	Všetky = -1
+	Hlavička = 100
+	Položka = 200
+End Enum
+
+Public Enum eModulPredkontPu
+	Všetky = 0
+	Pokladňa = 1
+	Banka = 2
+End Enum
+
+''' <summary>
+''' Banka and Pokladna swap values compared with eModulPredkontPu, so do not cast between the
+''' two enums.
+''' </summary>
+Public Enum eModulPredkontJu
+	<Description("Banka")> Banka = 1
+	<Description("Pokladňa")> Pokladna = 2
+	<Description("Iný príjem / iný výdaj")> Iný_Prijem_Iny_Vydaj = 3
+	<Description("Všetky")> Vsetky = 0
+End Enum

@@ -1,0 +1,2 @@
+Imports ObneDor.Fw.Base
+Imports System.Runtime.CompilerServices

@@ -1,0 +1,29 @@
+Imports System.ComponentModel
+Imports ObneDor.Fw.Data
+
+''' <summary>
+''' The sign encodes the side. Positive values are issued documents and receivables, and the
+''' negative of the same number is the received counterpart, e.g. 1 and -1.
+''' </summary>
+Public Enum eSaldoAgenda
+    Nešpecifikované = 0
+    <Description("Faktúry vystavené")>
+    FaktúryVystavené = 1
+    <Description("Faktúry prijaté")>
+    FaktúryPrijaté = -1
+    <Description("Predfaktúry vystavené")>
+    PredfaktúryVystavené = 2
+    <Description("Predfaktúry prijaté")>
+    PredfaktúryPrijaté = -2
+    <Description("Preddavkové faktúry vystavené")>
+    PreddavkovéFaktúryVystavené = 3
+    <Description("Preddavkové faktúry prijaté")>
+    PreddavkovéFaktúryPrijaté = -3
+    ''' <summary>
+    ''' The gap from 3 to 6 means the values do not run continuously.
+    ''' </summary>
+    <Description("Iné pohľadávky")>
+    InéPohľadávky = 6
+    <Description("Iné záväzky")>
+    InéZaväzky = -6
+End Enum

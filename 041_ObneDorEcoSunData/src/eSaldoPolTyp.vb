@@ -1,0 +1,8 @@
+''' <summary>
+''' The values are implicit: Žiadny = 0 is the default, Úhrada = 1 and Predpis = 2.
+''' </summary>
+Public Enum eSaldoPolTyp
+    Žiadny
+    Úhrada
+    Predpis
+End Enum

@@ -1,0 +1,12 @@
+Imports System.ComponentModel
+
+''' <summary>
+''' PodlaFA = 0 and PodlaOBJ = 1, the same numbers as eSposobOceneniaPoloziekObj. They are still
+''' separate types.
+''' </summary>
+Public Enum eSposobUplateniaZliav
+    <Description("Podľa faktúry")>
+    PodlaFA
+    <Description("Podľa objednávky")>
+    PodlaOBJ
+End Enum

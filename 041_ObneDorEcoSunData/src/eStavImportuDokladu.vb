@@ -1,0 +1,13 @@
+Imports System.ComponentModel
+
+''' <summary>
+''' Steps of 10 leave room between the states. The values rise in the order none, imported, checked.
+''' </summary>
+Public Enum eStavImportuDokladu
+    <Description("Žiadny")>
+    Ziadny = 0
+    <Description("Importovaný")>
+    Importovany = 10
+    <Description("Skontrolovaný")>
+    Skontrolovany = 20
+End Enum

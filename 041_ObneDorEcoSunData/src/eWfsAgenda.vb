@@ -1,0 +1,34 @@
+Imports System.ComponentModel
+Imports ObneDor.Fw.Data
+
+''' <summary>
+''' Values are explicit and leave gaps (20, 90 and others unused), so new agendas can be
+''' numbered without shifting existing ones.
+''' </summary>
+Public Enum eWfsAgenda
+    ''' <summary>
+    ''' Dokumenty, Organizácie, Výjazdy and Žiadanky carry only an English label.
+    ''' </summary>
+    <DescriptionEN("Documents")> Dokumenty = 0
+    <DescriptionEN("Organizations")> Organizácie = 10
+    <DescriptionEN("Service visits")> Výjazdy = 30
+    <ComponentModel.Description("Dodávateľ potvrdená faktúra")>
+    <DescriptionEN("Supplier - confirmed invoice")> Dodávateľ_potvrdená_faktúra = 40
+    <ComponentModel.Description("Dodávateľ zamietnutá faktúra")>
+    <DescriptionEN("Supplier - rejected invoice")> Dodávateľ_zamietnutá_faktúra = 50
+    <DescriptionEN("Requests")> Žiadanky = 60
+    <Description("Cenové dopyty")>
+    <DescriptionEN("Price inquiries")> CenovéDopyty = 70
+    <Description("Zmluvy dodávateľské")>
+    <DescriptionEN("Supplier contracts")> ZmluvyDodávateľské = 80
+    <Description("Faktúry došlé")>
+    <DescriptionEN("Incoming invoices")> FaktúryDošlé = 100
+    <Description("Objednávky vystavené")>
+    <DescriptionEN("Issued orders")> ObjednávkyVystavené = 110
+    ''' <summary>
+    ''' Declared on one line but labelled the same way as the other members.
+    ''' </summary>
+    <ComponentModel.Description("eFaktúry došlé")> <DescriptionEN("Incoming eInvoices")> eFaktúryDošlé = 120
+    <Description("Faktúry vystavené")>
+    <DescriptionEN("Issued invoices")> FaktúryVystavené = 200
+End Enum

@@ -1,0 +1,13 @@
+Imports ObneDor.Fw.Data
+
+Public Enum eWfsStav
+    ''' <summary>
+    ''' Not started is -1, so a zero default reads as in progress, not as not started.
+    ''' </summary>
+    <DescriptionEN("Not started")> Nezahájené = -1
+    <DescriptionEN("In progress")> Prebieha = 0
+    <DescriptionEN("Approved")> Schválené = 1
+    <DescriptionEN("Rejected")> Zamietnuté = 2
+    <DescriptionEN("Held")> Pozdržané = 3
+    <DescriptionEN("Completed")> Ukončené = 4
+End Enum

@@ -1,0 +1,12 @@
+Imports ObneDor.Fw.Data
+
+''' <summary>
+''' Prebieha is 5 here but 0 in eWfsStav; value 4 is unused.
+''' </summary>
+Public Enum eWfsStavZaznamu
+    <DescriptionEN("None")> Žiadny = 0
+    <DescriptionEN("Approved")> Schválené = 1
+    <DescriptionEN("Rejected")> Zamietnuté = 2
+    <DescriptionEN("Held")> Pozdržané = 3
+    <DescriptionEN("In progress")> Prebieha = 5
+End Enum

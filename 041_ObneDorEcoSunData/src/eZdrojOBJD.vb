@@ -1,0 +1,61 @@
+''' <summary>
+''' Values step by 10 from 0; each new source takes the next free ten. Labels can differ from
+''' member names: mFENREVEL shows as "mOASIS" and EcoSunRAS as "EcoSun API".
+''' </summary>
+Public Enum eZdrojOBJD
+
+    <ComponentModel.Description("Manuálne")>
+    Manualne = 0
+
+    <ComponentModel.Description("Web Obrirex")>
+    WebObrirex = 10
+
+    <ComponentModel.Description("mOASIS")>
+    mFENREVEL = 20
+
+    <ComponentModel.Description("Web VFP")>
+    WebVFP = 30
+
+    <ComponentModel.Description("EcoSun API")>
+    EcoSunRAS = 40
+
+    <ComponentModel.Description("Eshop")>
+    Eshop = 50
+
+    <ComponentModel.Description("Orion")>
+    Orion = 60
+
+    <ComponentModel.Description("EDI")>
+    EDI = 70
+
+    <ComponentModel.Description("ABRA")>
+    ABRA = 80
+
+    <ComponentModel.Description("TELRITIA")>
+    TELRITIA = 90
+
+    <ComponentModel.Description("QUALENIA")>
+    QUALENIA = 100
+
+    <ComponentModel.Description("CYDATO")>
+    CYDATO = 110
+
+    <ComponentModel.Description("MRP")>
+    MRP = 120
+
+    <ComponentModel.Description("BASE")>
+    BASE = 130
+
+    <ComponentModel.Description("FiskalPro")>
+    FiskalPro = 140
+
+    <ComponentModel.Description("Oberon")>
+    Oberon = 150
+
+    <ComponentModel.Description("ClickEshop")>
+    ClickEshop = 160             ' 2025-03-27 zmena
+
+    <ComponentModel.Description("Helios API")>
+    HeliosApi = 170 '  2025-07-15 zmena
+
+End Enum

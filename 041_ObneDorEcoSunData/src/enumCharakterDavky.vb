@@ -1,0 +1,33 @@
+Imports System.ComponentModel
+
+''' <summary>
+''' Values start at 1, so an unset field (0) names no member.
+''' </summary>
+Public Enum enumCharakterDavky
+
+    <Description("Nová")>
+    Nová = 1
+
+    <Description("Opravná")>
+    Opravná = 2
+
+    <Description("Aditívna")>
+    Aditívna = 3
+
+End Enum
+
+''' <summary>
+''' Same numbering as enumCharakterDavky, 1 to 3, with no zero member.
+''' </summary>
+Public Enum enumCharakterDavkyHlasenia
+
+    <Description("hlásenie")>
+    hlásenie = 1
+
+    <Description("opravné hlásenie")>
+    opravné_hlásenie = 2
+
+    <Description("dodatočné hlásenie")>
+    dodatočné_hlásenie = 3
+
+End Enum

@@ -1,0 +1,192 @@
+Imports System.ComponentModel
+Imports DC = ObneDor.Fw.Data
+
+''' <summary>
+''' The number in brackets in each label equals the member's value. OrderByValue sets the
+''' display order, separate from the value, and runs 0 to 40 in declaration order. A new member
+''' takes the next order number and a value not used by any other member. DC is an alias for
+''' ObneDor.Fw.Data.
+''' </summary>
+Public Enum enumDruhNepritomnosti
+    <Description("Riadna dovolenka [1009]")>
+    <DC.OrderByValue(0)>
+    Riadna_dovolenka = 1009
+
+    <Description("Pracovné voľno s náhradou [1010]")>
+    <DC.OrderByValue(1)>
+    Pracovné_voľno_s_náhradou = 1010
+
+    ''' <summary>
+    ''' Nemoc has value 0, so an unset field reads as illness even though its display order is
+    ''' 2.
+    ''' </summary>
+    <Description("Nemoc [0]")>
+    <DC.OrderByValue(2)>
+    Nemoc = 0
+
+    <Description("Ošetrovné 14d [514]")>
+    <DC.OrderByValue(3)>
+    Ošetrovné14d = 514
+
+    <Description("Ošetrovné 90d [590]")>
+    <DC.OrderByValue(4)>
+    Ošetrovné90d = 590
+
+    ''' <summary>
+    ''' Values here are far apart (1009, 0, 514, 2046), so sorting by value gives a different
+    ''' order than OrderByValue.
+    ''' </summary>
+    <Description("Ošetrovne bez obmedzenia [2046]")>
+    <DC.OrderByValue(5)>
+    Ošetrovné_bez_obmedzenia = 2046
+
+    <Description("Nepracovný úraz [2]")>
+    <DC.OrderByValue(6)>
+    Nepracovný_úraz = 2
+
+    <Description("Pracovný úraz [3]")>
+    <DC.OrderByValue(7)>
+    Pracovný_úraz = 3
+
+    <Description("Materské [4]")>
+    <DC.OrderByValue(8)>
+    Materské = 4
+
+    <Description("Rodičovská dovolenka [5]")>
+    <DC.OrderByValue(9)>
+    Rodičovská_dovolenka = 5
+
+    <Description("Otcovské - materské [3009]")>
+    <DC.OrderByValue(10)>
+    Otcovské_materské = 3009
+
+    <Description("Otcovské - materské bez nároku na dávku [3010]")>
+    <DC.OrderByValue(11)>
+    Otcovské_materské_bezDavky = 3010
+
+    <Description("Nemoc bez náhrady príjmu [7]")>
+    <DC.OrderByValue(12)>
+    Nemoc_BezNP = 7
+
+    <Description("Nemoc krátenie náhrady príjmu [707]")>
+    <DC.OrderByValue(13)>
+    Nemoc_Kratenie_NP = 707
+
+    <Description("PV s náhradou nesledované [1016]")>
+    <DC.OrderByValue(14)>
+    PV_s_náhradou_nesledované = 1016
+
+    <Description("PV odbory a zamestnanecká rada [1019]")>
+    <DC.OrderByValue(15)>
+    PV_odbory_a_zamestnanecká_rada = 1019
+
+    <Description("Pracovné voľno bez náhrady [1017]")>
+    <DC.OrderByValue(16)>
+    Pracovné_voľno_bez_náhrady = 1017
+
+    <Description("Sprevádzanie člena rodiny [1018]")>
+    <DC.OrderByValue(17)>
+    Sprevádzanie_člena_rodiny = 1018
+
+    <Description("Sprevádzanie člena rodiny 14 dní [1418]")>
+    <DC.OrderByValue(18)>
+    Sprevádzanie_člena_rodiny_14dni = 1418
+
+    <Description("Náhradné voľno [1011]")>
+    <DC.OrderByValue(19)>
+    Náhradné_voľno = 1011
+
+    <Description("Náhradné voľno bez náhrady [211]")>
+    <DC.OrderByValue(20)>
+    Náhradné_voľno_bez_náhrady = 211
+
+    <Description("Školské voľno [1012]")>
+    <DC.OrderByValue(21)>
+    Školské_voľno = 1012
+
+    <Description("Kĺzavé voľno [1013]")>
+    <DC.OrderByValue(22)>
+    Kĺzavé_voľno = 1013
+
+    <Description("Neplatené voľno [1014]")>
+    <DC.OrderByValue(23)>
+    Neplatené_voľno = 1014
+
+    <Description("Absencia [1015]")>
+    <DC.OrderByValue(24)>
+    Absencia = 1015
+
+    <Description("Absencia bez krátenia dovolenky [17]")>
+    <DC.OrderByValue(25)>
+    Absencia_bez_krátenia_dovolenky = 17
+
+    <Description("Absencia krátenie dovolenky 2 dni [18]")>
+    <DC.OrderByValue(26)>
+    Absencia_krátenie_dovolenky_2_dni = 18
+
+    <Description("Nariadené voľno 60 percent zamestnávateľom [1026]")>
+    <DC.OrderByValue(27)>
+    Nariadené_voľno_60_percent_zamestnávateľom = 1026
+
+    <Description("Nariadené voľno 80% zamestnávateľom [2026]")>
+    <DC.OrderByValue(28)>
+    Nariadené_voľno_80_percent_zamestnávateľom = 2026
+
+    <Description("Nariadené voľno 100% zamestnávateľom [2036]")>
+    <DC.OrderByValue(29)>
+    Nariadené_voľno_100_percent_zamestnávateľom = 2036
+
+    <Description("Prekážky v práci 80-100% (Kurzarbeit) [4046]")>
+    <DC.OrderByValue(30)>
+    Nariadené_voľno_KurzArbeit_zamestnávateľom = 4046
+
+    <Description("Prekážky v práci 80% (Kurzarbeit) [4050]")>
+    <DC.OrderByValue(31)>
+    Nariadené_voľno_KurzArbeit80_zamestnávateľom = 4050
+
+    <Description("Poveternostné vplyvy [36]")>
+    <DC.OrderByValue(32)>
+    Poveternostné_vplyvy = 36
+
+    <Description("Štrajk [1086]")>
+    <DC.OrderByValue(33)>
+    Štrajk = 1086
+
+    <Description("Výkon funkcie [61]")>
+    <DC.OrderByValue(34)>
+    Výkon_funkcie = 61
+
+    <Description("Väzba a odňatie slobody [221]")>
+    <DC.OrderByValue(35)>
+    Väzba_a_odňatie_slobody = 221
+
+    <Description("Zánik podporného obdobia [72]")>
+    <DC.OrderByValue(36)>
+    Zánik_podporného_obdobia = 72
+
+    ''' <summary>
+    ''' Value 1 sits near the end of the display order while its value sorts second lowest.
+    ''' </summary>
+    <Description("Ošetrovné - platné do 31.03.2021 [1]")>
+    <DC.OrderByValue(37)>
+    Ošetrovné = 1
+
+    ' 2024-08-29 zmena
+    <Description("Služobná cesta (FP) [900]")>
+    <DC.OrderByValue(38)>
+    Služobná_cesta = 900
+
+
+    ' 2024-12-20 zmena
+    <Description("Sick days [4830]")>
+    <DC.OrderByValue(39)>
+    Sick_days = 4830
+
+    ''' <summary>
+    ''' This is the last display position, 40; the next member takes 41.
+    ''' </summary>
+    <Description("Rekondičný pobyt [4850]")>
+    <DC.OrderByValue(40)>
+    Rekondičný_pobyt = 4850
+
+End Enum

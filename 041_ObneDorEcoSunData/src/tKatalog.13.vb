@@ -1,0 +1,46 @@
+Partial Public Class tKatalog
+	Inherits XpoEcoSunStav
+	Implements IOasisCeny, IStromKategorii
+
+	''' <summary>
+	''' Explicit spaced values stay fixed if members are reordered and leave room to insert new
+	''' ones between.
+	''' </summary>
+	Public Enum eVariantTyp
+		Ziadny = 0
+		Sumarny = 10
+		[Variant] = 20
+	End Enum
+
+End Class
+
+''' <summary>
+''' This plain class is not an XPO object and only pairs the two units for list display.
+''' </summary>
+Public Class MJPVforList
+
+	Private _MJ As tMJ
+
+	<DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "MJ", "MJ")>
+	Public Property MJ As tMJ
+		Get
+			Return _MJ
+		End Get
+		Set(value As tMJ)
+			_MJ = value
+		End Set
+	End Property
+
+	Private _mJpv As tMjPV
+
+	<DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "MJpv", "MJpv")>
+	Public Property MJpv As tMjPV
+		Get
+			Return _mJpv
+		End Get
+		Set(value As tMjPV)
+			_mJpv = value
+		End Set
+	End Property
+
+End Class

@@ -1,0 +1,65 @@
+Imports System.ComponentModel
+Imports DevExpress.Xpo
+Imports ObneDor.Fw.Base
+Imports ObneDor.Fw.Data
+
+''' <summary>
+''' First of three levels of person categories, kept in display order through iPoradie.
+''' </summary>
+<TypTabulky(TypTabulkyAttribute.Ciselnik.Ano), _
+ NazovTabulky("Kategória osoby 1", "Kategórie osoby 1"), _
+ Aplikacia(eAplikaciaTyp.EcoSun)> _
+Public Class tKategoriaOsoby1
+    Inherits Data.XpoEcoSun
+
+    Implements iPoradie
+
+    Private _PoradieRiadku As Decimal
+    Private _Nazov As String
+
+    ''' <summary>
+    ''' Being Decimal, a row can go between 1 and 2 as 1.5 without renumbering. The index is not
+    ''' unique, so equal order values are allowed.
+    ''' </summary>
+    <DXDisplayName(GetType(tKategoriaOsoby1), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku"), _
+     GroupField("Systémové polia"), _
+     Indexed()> _
+    Public Property iPoradieRiadku As Decimal Implements iPoradie.iPoradieRiadku
+        Get
+            Return _PoradieRiadku
+        End Get
+        Set(ByVal value As Decimal)
+            SetPropertyValue(Of Decimal)("PoradieRiadku", _PoradieRiadku, value)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The column holds at most 50 characters.
+    ''' </summary>
+    <ShowInGrid(InGrid.Skryte), _
+     Size(50), _
+     DXDisplayName(GetType(tKategoriaOsoby1), "EcoSunDataRes", "Nazov", "Názov")> _
+    Public Property Nazov As String
+        Get
+            Return _Nazov
+        End Get
+        Set(ByVal value As String)
+            SetPropertyValue(Of String)("Nazov", _Nazov, value)
+        End Set
+    End Property
+
+    Public Sub New(ByVal session As UnitOfWorkEcoSun)
+        MyBase.New(session)
+    End Sub
+
+    ''' <summary>
+    ''' Mirrors Nazov, so it is Nothing until a name is set.
+    ''' </summary>
+    <DXDisplayName(GetType(tKategoriaOsoby1), "EcoSunDataRes", "LogString", "LogString")> _
+    Public Overrides ReadOnly Property LogString As String
+        Get
+            Return Me.Nazov
+        End Get
+    End Property
+
+End Class

@@ -1,0 +1,9 @@
+Imports DevExpress.Xpo
+Imports ObneDor.Fw.Data
+Imports ObneDor.Fw.Data.ValidacnePravidlo.FunkciaValidacie
+Imports DevExpress.Utils.Svg
+Imports System.ComponentModel.DataAnnotations
+Imports ObneDor.EcoSun.VyuctovanieRezijnychNakladovData
+Imports Microsoft.VisualBasic.FileIO
+Imports DevExpress.Utils.Drawing.Animation
+Imports ObneDor.Fw.Base

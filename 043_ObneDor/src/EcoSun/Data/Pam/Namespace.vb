@@ -1,0 +1,2 @@
+Namespace EcoSun.Data.Pam
+End Namespace

@@ -1,0 +1,16 @@
+Imports ObneDor.Fw.Data
+
+''' <summary>
+''' Inherits NastaveniaCS, so its settings travel together with these three.
+''' </summary>
+Public Class DataConfiguration
+    Inherits NastaveniaCS
+
+    Public Property Rok As String
+    Public Property KodWebObchod As String
+    'Nastavuje sa podla stareho systemu
+    Public Property KonverziaKodovania As Integer
+
+
+
+End Class
