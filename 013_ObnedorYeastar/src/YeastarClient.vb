@@ -179,13 +179,13 @@ Public Class YeastarClient
                            Dim name As String = If(String.IsNullOrEmpty(payload.callerName), "Yeastar", payload.callerName)
 
                            ' Smer hovoru
-                           Dim callType As TypHovoru = TypHovoru.Unknown
+                           Dim callType As TypHovoru = TypHovoru.Neznamy
                            If String.Equals(payload.direction, "inbound", StringComparison.OrdinalIgnoreCase) Then
-                               callType = TypHovoru.Incoming
+                               callType = TypHovoru.Prichadzajuci
                            ElseIf String.Equals(payload.direction, "outbound", StringComparison.OrdinalIgnoreCase) Then
-                               callType = TypHovoru.Outgoing
+                               callType = TypHovoru.Odchadzajuci
                            ElseIf String.Equals(payload.direction, "internal", StringComparison.OrdinalIgnoreCase) Then
-                               callType = TypHovoru.Internal
+                               callType = TypHovoru.Interny
                            End If
 
                            Select Case payload.state.ToLowerInvariant()
@@ -386,6 +386,7 @@ Public Class YeastarClient
             _hubConnection = New HubConnection(serverRoot)
             _hubProxy = _hubConnection.CreateHubProxy("ecoSunNotifications")
             _hubProxy.On(Of CallInfoPayload)("callStateChanged", Sub(payload) MapYeastarEventToXapi(payload))
+            _hubProxy.On(Of CallInfoPayload)("callStateChanged", AddressOf OnCallStateChangedFromServer)
             AddHandler _hubConnection.StateChanged, AddressOf OnHubStateChanged
 
             Await _hubConnection.Start(New Transports.ServerSentEventsTransport())

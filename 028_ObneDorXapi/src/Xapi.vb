@@ -468,13 +468,13 @@ Public Class Xapi
                             If Not node.Attributes.GetNamedItem("Type") Is Nothing Then
                                 Select Case node.Attributes.GetNamedItem("Type").Value
                                     Case "INC"
-                                        TDir = TypHovoru.PrichadzajuciHovor
+                                        TDir = TypHovoru.Prichadzajuci
                                         Exit Select
                                     Case "OUT"
-                                        TDir = TypHovoru.OdchadzajuciHovor
+                                        TDir = TypHovoru.Odchadzajuci
                                         Exit Select
                                     Case Else
-                                        TDir = TypHovoru.NeznamyHovor
+                                        TDir = TypHovoru.Neznamy
                                         Exit Select
                                 End Select
 
