@@ -47,7 +47,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://login.salesforce.com/services/Soap/c/42.0/0DF570000000v6z")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8442/services/Soap/c/42.0/0DF570000000v6z")>  _
         Public ReadOnly Property Test1_WebReference1_SforceService() As String
             Get
                 Return CType(Me("Test1_WebReference1_SforceService"),String)

@@ -1,0 +1,596 @@
+' Written for this build: the types of the enterprise SOAP proxy (API v42.0) that the first
+' commit's files use and do not hold, with only the members their callers use.
+
+''' <summary>
+''' Base of every record. XmlInclude names each record class, so a record sent or read as sObject
+''' carries its own type (xsi:type) and fields.
+''' </summary>
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Account)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Account_Classification__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Account_Classification__Feed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Account_Classification__Share)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Account_Classification__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Account_Subsidiary__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Account_Subsidiary__Feed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Account_Subsidiary__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Account_Subsidiary__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AccountPartner)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AccountShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AccountTag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AccountTeamMember)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ActionLinkGroupTemplate)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ActionLinkTemplate)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ActivityHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AdditionalNumber)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AgentWork)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AgentWorkShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Announcement)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ApexComponent)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ApexEmailNotification)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ApexPageInfo)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ApexTestQueueItem)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AppMenuItem)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Asset)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AssetHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AssetRelationship)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AssetRelationshipFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AssetRelationshipHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AssetTag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AssetTokenEvent)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AssignmentRule)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AsyncApexJob)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AttachedContentDocument)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AttachedContentNote)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Attachment)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(AuthSession)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(BackgroundOperation)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(BrandTemplate)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(BusinessHours)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(BusinessProcess)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CallCenter)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Campaign)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CampaignFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CampaignHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CampaignMember)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CampaignMemberStatus)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CampaignShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CampaignTag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CaseComment)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CaseContactRole)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CaseFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CaseHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CaseShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CaseSolution)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CaseStatus)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CaseSubjectParticle)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CaseTag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CaseTeamMember)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CaseTeamRole)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CaseTeamTemplate)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CaseTeamTemplateMember)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CaseTeamTemplateRecord)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CategoryData)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CategoryNode)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CategoryNodeLocalization)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Changes__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Changes__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChangesConfiguration__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChangesConfiguration__Feed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChangesConfiguration__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChangesConfiguration__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChannelProgram)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChannelProgramLevel)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChannelProgramLevelFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChannelProgramLevelHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChannelProgramMember)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChannelProgramShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChatterActivity)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChatterAnswersActivity)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChatterAnswersReputationLevel)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChatterExtension)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChatterExtensionConfig)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ChatterExtensionLocalization)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ClientBrowser)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Cockpit_Zahlen__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Cockpit_Zahlen__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Cockpit_Zahlen__Share)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Cockpit_Zahlen__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CollaborationGroup)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CollaborationGroupFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CollaborationGroupMember)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CollaborationGroupMemberRequest)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Community)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ConnectedApplication)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Contact)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContactTag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentAsset)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentBody)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentDistribution)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentDistributionView)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentDocument)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentDocumentFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentDocumentHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentDocumentLink)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentDocumentSubscription)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentFolder)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentFolderItem)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentFolderLink)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentFolderMember)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentHubItem)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentHubRepository)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentNote)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentNotification)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentTagSubscription)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentUserSubscription)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentVersion)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentVersionComment)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentVersionHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentVersionRating)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentWorkspace)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentWorkspaceDoc)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentWorkspaceMember)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentWorkspacePermission)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContentWorkspaceSubscription)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Contract)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContractContactRole)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContractFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContractHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContractStatus)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ContractTag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CorsWhitelistEntry)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Country__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Country__Feed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Country__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Country__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Country_region__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Country_region__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CronJobDetail)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CronTrigger)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CspTrustedSite)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CurrencyType)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CustomBrand)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CustomBrandAsset)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CustomPermission)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(CustomPermissionDependency)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Dashboard)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DashboardComponent)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DashboardComponentFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DashboardFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DashboardTag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DataAssessmentFieldMetric)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DataAssessmentMetric)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DataAssessmentValueMetric)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DatacloudAddress)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DataIntegrationRecordPurchasePermission)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DatasetExport)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DatasetExportEvent)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DatasetExportPart)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DataType)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Domain)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DomainSite)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DuplicateRecordItem)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DuplicateRecordSet)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(DuplicateRule)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(EmailCapture)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(EmailMessage)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(EmailTemplate)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(EmbeddedServiceDetail)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(EntityParticle)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(EntitySubscription)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(EventBusSubscriber)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(EventFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(EventLogFile)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(EventRecurrenceException)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(EventRelation)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(EventTag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(EventWhoRelation)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ExternalDataSource)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ExternalDataUserAuth)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FeedAttachment)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FeedComment)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FeedItem)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FeedLike)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FeedPollChoice)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FeedPollVote)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FeedRevision)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FeedSignal)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FeedTrackedChange)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FieldDefinition)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FieldPermissions)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FileSearchActivity)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FinancePlan__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FinancePlan__Feed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FinancePlan__Share)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FinancePlan__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FiscalYearSettings)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FlexQueueItem)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FlowInterview)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FlowInterviewShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FlowRecordRelation)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Folder)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(FolderedContentDocument)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ForecastShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Group)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(help__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(help__Feed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(help__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(installed_product__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(installed_product_guarantee__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(installed_product_guarantee__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(installed_product_guarantee__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(installed_product_history__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(installed_product_history__Feed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(installed_product_history__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(installed_product_history__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(KnowledgeableUser)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Lead)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(LeadFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(LeadHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(LeadShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(LeadStatus)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(LeadTag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(LightningComponentBundle)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(LightningComponentResource)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ListEmail)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ListEmailRecipientSource)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ListEmailShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ListView)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ListViewChart)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ListViewChartInstance)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(LoginHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(LoginIp)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(LookedUpFromActivity)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(lookup_list__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(lookup_list__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Meeting_Report__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Meeting_Report__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Meeting_Report__Share)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Meeting_Report__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Name)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(NavigationLinkSet)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(NavigationMenuItem)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(NavigationMenuItemLocalization)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Network)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(NetworkActivityAudit)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(NetworkAffinity)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(NetworkMember)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(NetworkMemberGroup)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(NetworkModeration)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(NetworkPageOverride)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(NetworkSelfRegistration)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(NetworkUserHistoryRecent)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Note)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(NoteAndAttachment)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(NoteTag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ObjectPermissions)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(OpenActivity)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Opportunity)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(OpportunityPartner)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(OpportunityShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(OpportunityStage)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(OpportunityTag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(OpportunityTeamMember)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Organization)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(OrgLifecycleNotification)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(OrgWideEmailAddress)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(OutgoingEmail)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(OutgoingEmailRelation)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(OwnedContentDocument)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(OwnerChangeOptionInfo)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Partner)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PartnerFundAllocation)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PartnerFundAllocationFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PartnerFundAllocationHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PartnerFundAllocationShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PartnerFundClaim)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PartnerFundClaimFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PartnerFundClaimHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PartnerFundClaimShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PartnerFundRequest)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PartnerFundRequestFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PartnerFundRequestHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PartnerMarketingBudgetShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PartnerRole)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PendingServiceRouting)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PendingServiceRoutingShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Period)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PermissionSet)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PermissionSetAssignment)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PermissionSetLicense)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PermissionSetLicenseAssign)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Pricebook2)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Product2)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Product2History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Profile)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Project_protection__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Project_protection__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Project_protection__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(PushTopic)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Question)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(QuestionDataCategorySelection)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(QuestionReportAbuse)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(QuestionSubscription)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(QueueRoutingConfig)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(QueueSobject)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(QuickText)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(QuickTextHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(QuickTextShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(quivalentes_Produkt__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(quivalentes_Produkt__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(quivalentes_Produkt__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Quote)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(QuoteDocument)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(QuoteFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(QuoteShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(QuoteTemplateRichTextData)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(RecentlyViewed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(RecordType)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(RecordTypeLocalization)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(related_ServiceteamProducts__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(related_ServiceteamProducts__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(related_ServiceteamProducts__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(RelationshipDomain)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(RelationshipInfo)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Reply)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ReplyReportAbuse)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Report)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ReportFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ReportTag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ReputationLevel)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ReputationLevelLocalization)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ReputationPointsRule)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep__Feed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_Account__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_Account__Feed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_Account__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_Account__Share)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_Account__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_Company__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_Company__Feed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_Company__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_Company__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_Manager__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_Manager__Feed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_Manager__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_Manager__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_WIN__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_WIN__Feed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_WIN__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Rep_WIN__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Territories__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Territories__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Sales_Territories__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SalesOfficeGroup__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SalesOfficeGroup__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SalesOfficeGroup__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SalesRepGroup__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SalesRepGroup__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SalesRepGroup__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SamlSsoConfig)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Scontrol)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ScontrolLocalization)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SearchActivity)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SearchLayout)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SecureAgentsCluster)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SecurityCustomBaseline)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ServiceChannel)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ServiceChannelStatus)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ServicePresenceStatus)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Serviceteam__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Serviceteam__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Serviceteam__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ServiceteamCompanyProductAssignment__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(ServiceteamCompanyProductAssignment__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SessionPermSetActivation)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SetupAuditTrail)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SetupEntityAccess)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Site)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SiteFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SiteHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SocialPersona)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SocialPersonaHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SocialPost)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SocialPostFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SocialPostHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SocialPostShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Solution)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SolutionFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SolutionHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SolutionStatus)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(SolutionTag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(special_characters__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(special_characters__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Stamp)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(StampAssignment)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(StampLocalization)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(StaticResource)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(StreamingChannel)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(StreamingChannelShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Subsidiary__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Subsidiary__Feed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Subsidiary__Share)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Subsidiary__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TagDefinition)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Task)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TaskFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TaskPriority)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TaskRecurrenceException)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TaskRelation)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TaskStatus)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TaskTag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TaskWhoRelation)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Default_Email_Sender__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Default_Email_Sender__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Enhanced_License_Settings__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Enhanced_License_Settings__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Fonts__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Fonts__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__HTML_Decode__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__HTML_Decode__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template__Share)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template_Data_Set__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template_Data_Set__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template_Data_Source__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template_Data_Source__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template_Part__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template_Part__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template_Text__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template_Text__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template_Text_Part__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template_Text_Part__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template_Text_Part_Versioned__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template_Text_Part_Versioned__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template_Text_Versioned__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TemplateVizArt__Template_Text_Versioned__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TenantUsageEntitlement)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Topic)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TopicAssignment)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TopicFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TopicLocalization)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TopicUserEvent)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Trade_show_Report__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Trade_show_Report__Feed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Trade_show_Report__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Trade_show_Report__Share)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Trade_show_Report__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TriggerStatus__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(TriggerStatus__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UIN_number__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UIN_number__Feed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UIN_number__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UIN_number__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UndecidedEventRelation)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(User)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserAccountTeamMember)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserAppInfo)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserAppMenuCustomization)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserAppMenuCustomizationShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserAppMenuItem)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserCustomBadge)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserCustomBadgeLocalization)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserEntityAccess)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserFieldAccess)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserLicense)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserProvAccount)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserProvAccountStaging)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserProvisioningConfig)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserProvisioningRequest)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserProvisioningRequestShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserRecordAccess)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserRole)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserServicePresence)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserServicePresenceShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(UserTeamMember)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Validation_Rules__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Validation_Rules__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(WaveCompatibilityCheckItem)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(WebLink)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(WebLinkLocalization)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Wettbewerbsprodukt__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Wettbewerbsprodukt__History)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(Wettbewerbsprodukt__Tag)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(WIM_Numbers__c)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(WorkAccess)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(WorkAccessShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(WorkBadge)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(WorkBadgeDefinition)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(WorkBadgeDefinitionFeed)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(WorkBadgeDefinitionHistory)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(WorkBadgeDefinitionShare)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(WorkThanks)),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(WorkThanksShare)),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="urn:sobject.enterprise.soap.sforce.com")>  _
+Partial Public Class sObject
+
+    Private fieldsToNullField() As String
+
+    Private idField As String
+
+    <System.Xml.Serialization.XmlElementAttribute("fieldsToNull", IsNullable:=True)>  _
+    Public Property fieldsToNull() As String()
+        Get
+            Return Me.fieldsToNullField
+        End Get
+        Set
+            Me.fieldsToNullField = Value
+        End Set
+    End Property
+
+    <System.Xml.Serialization.XmlElementAttribute(IsNullable:=True)>  _
+    Public Property Id() As String
+        Get
+            Return Me.idField
+        End Get
+        Set
+            Me.idField = Value
+        End Set
+    End Property
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="urn:sobject.enterprise.soap.sforce.com")>  _
+Partial Public Class UserRecordAccess
+    Inherits sObject
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="urn:sobject.enterprise.soap.sforce.com")>  _
+Partial Public Class PermissionSet
+    Inherits sObject
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="urn:sobject.enterprise.soap.sforce.com")>  _
+Partial Public Class Profile
+    Inherits sObject
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="urn:sobject.enterprise.soap.sforce.com")>  _
+Partial Public Class Pricebook2
+    Inherits sObject
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="urn:sobject.enterprise.soap.sforce.com")>  _
+Partial Public Class CustomPermission
+    Inherits sObject
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="urn:sobject.enterprise.soap.sforce.com")>  _
+Partial Public Class ExternalDataSource
+    Inherits sObject
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="urn:sobject.enterprise.soap.sforce.com")>  _
+Partial Public Class Domain
+    Inherits sObject
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="urn:sobject.enterprise.soap.sforce.com")>  _
+Partial Public Class ListView
+    Inherits sObject
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlIncludeAttribute(GetType(address)),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="urn:enterprise.soap.sforce.com")>  _
+Partial Public Class location
+End Class
+
+<System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="urn:enterprise.soap.sforce.com")>  _
+Partial Public Class address
+    Inherits location
+End Class
