@@ -1,0 +1,126 @@
+Imports System.IO
+
+''' <summary> Kde sa hľadá predvolený priečinok: spoločný pre všetkých, alebo vlastný pre používateľa. </summary>
+Public Enum EnumDefDir
+    Predvoleny = 0
+    Sys = 0
+    GlobalnyAdresar = 0
+    NastaveniaFirmy = 0
+    Usr = 1
+    LokalnyAdresar = 1
+    NastaveniaPouzivatela = 1
+End Enum
+
+''' <summary>
+''' Cesty aplikácie. Všetky priečinky ležia pod Adresar (priečinok programu) okrem Temp
+''' (pod dočasným priečinkom systému); vracajú sa s oddeľovačom na konci a pri prvom
+''' použití sa vytvoria.
+''' </summary>
+Public Class Cesty
+
+    ''' <summary> Druhy predvolených priečinkov (podpriečinky pod Default). </summary>
+    Public Enum eTypDefault
+        Data
+        AppDataSablony
+        AppDefDir
+        Temp
+        Sablony
+        Exe
+        DefaultDir
+        GridColumns
+        ZoznamNastaveniaPivot
+        DC
+        DefSaund
+        Wcf
+    End Enum
+
+    Private Shared _exe As String
+
+    Public Sub New()
+    End Sub
+
+    ''' <summary> Cesty pre dáta aplikácie (tie ležia pod priečinkom programu). </summary>
+    Public Sub New(ByVal pAplikaciaData As Object)
+    End Sub
+
+    ''' <summary> Plná cesta k spustenému programu; nastavuje ju štart aplikácie. </summary>
+    Public Property Exe As String
+        Get
+            If String.IsNullOrEmpty(_exe) Then Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, AppDomain.CurrentDomain.FriendlyName)
+            Return _exe
+        End Get
+        Set(value As String)
+            _exe = value
+        End Set
+    End Property
+
+    ''' <summary> Priečinok programu. </summary>
+    Public ReadOnly Property Adresar As String
+        Get
+            Return Retazce.AddBs(Path.GetDirectoryName(Path.GetFullPath(Exe)))
+        End Get
+    End Property
+
+    Private Shared Function Priecinok(ByVal ParamArray pCasti As String()) As String
+        Dim cesta As String = Retazce.AddBs(Path.Combine(pCasti))
+        Subory.AdresarKontrolaVytvor(cesta, True)
+        Return cesta
+    End Function
+
+    ''' <summary> Dočasný priečinok aplikácie. </summary>
+    Public ReadOnly Property Temp As String
+        Get
+            Return Priecinok(Path.GetTempPath, "ObneDor")
+        End Get
+    End Property
+
+    ''' <summary> Priečinok logov. </summary>
+    Public ReadOnly Property LogDir As String
+        Get
+            Return Priecinok(Adresar, "Log")
+        End Get
+    End Property
+
+    ''' <summary> Priečinok nastavení (rozloženia okien) všetkých používateľov. </summary>
+    Public ReadOnly Property Settings As String
+        Get
+            Return Priecinok(Adresar, "Settings")
+        End Get
+    End Property
+
+    ''' <summary> Priečinok nastavení jedného používateľa. </summary>
+    Public ReadOnly Property SettingsUzivatel(ByVal pLogin As String) As String
+        Get
+            Return Priecinok(Settings, pLogin)
+        End Get
+    End Property
+
+    ''' <summary> Priečinok záloh nastavení. </summary>
+    Public ReadOnly Property SettingsZalohy As String
+        Get
+            Return Priecinok(Adresar, "SettingsZalohy")
+        End Get
+    End Property
+
+    ''' <summary> Priečinok súborov jedného používateľa. </summary>
+    Public ReadOnly Property UserUzivatel(ByVal pLogin As String) As String
+        Get
+            Return Priecinok(Adresar, "User", pLogin)
+        End Get
+    End Property
+
+    ''' <summary> Koreň zdrojov projektu (súbory .resx); v nasadení je to priečinok programu. </summary>
+    Public Function DefaultDirProject() As String
+        Return Adresar
+    End Function
+
+    ''' <summary>
+    ''' Predvolený priečinok daného druhu: spoločný (Default\druh\), alebo pre používateľa
+    ''' systému (Default\druh\User\meno\).
+    ''' </summary>
+    Public Function DefaultDir(ByVal pTyp As eTypDefault, ByVal pKde As EnumDefDir) As String
+        If pKde = EnumDefDir.Usr Then Return Priecinok(Adresar, "Default", pTyp.ToString, "User", Environment.UserName)
+        Return Priecinok(Adresar, "Default", pTyp.ToString)
+    End Function
+
+End Class

@@ -1,0 +1,105 @@
+Imports System.IO
+Imports System.Security.Cryptography
+Imports System.Text
+
+''' <summary>
+''' Práca so súbormi a priečinkami. Text sa bez udaného kódovania číta a zapisuje
+''' v kódovej stránke Windows-1250.
+''' </summary>
+Public Module Subory
+
+    Private ReadOnly Property PredvoleneKodovanie As Encoding
+        Get
+            Return Encoding.GetEncoding(1250)
+        End Get
+    End Property
+
+    Private Function Kodovanie(ByVal pKodovanie As String) As Encoding
+        If String.IsNullOrEmpty(pKodovanie) Then Return PredvoleneKodovanie
+        Return Encoding.GetEncoding(pKodovanie)
+    End Function
+
+    ''' <summary> True, keď priečinok existuje. </summary>
+    Public Function AdresarKontrola(ByVal pAdresar As String) As Boolean
+        Return Not String.IsNullOrEmpty(pAdresar) AndAlso Directory.Exists(pAdresar)
+    End Function
+
+    ''' <summary>
+    ''' True, keď priečinok existuje; keď nie a pVytvor je zapnuté, vytvorí ho
+    ''' (aj s nadradenými). False, keď priečinok nie je a vytvoriť sa nedal.
+    ''' </summary>
+    Public Function AdresarKontrolaVytvor(ByVal pAdresar As String, Optional ByVal pVytvor As Boolean = True) As Boolean
+        If String.IsNullOrEmpty(pAdresar) Then Return False
+        If Directory.Exists(pAdresar) Then Return True
+        If Not pVytvor Then Return False
+        Try
+            Directory.CreateDirectory(pAdresar)
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    ''' <summary> Zapíše text do súboru (pridá na koniec, ak pPridat); chýbajúci priečinok vytvorí. </summary>
+    Public Function StrToFile(ByVal Text As String, ByVal filename As String, Optional ByVal pPridat As Boolean = False, Optional ByVal pKodovanie As String = "") As Boolean
+        Try
+            Dim adresar As String = Path.GetDirectoryName(Path.GetFullPath(filename))
+            If Not String.IsNullOrEmpty(adresar) Then Directory.CreateDirectory(adresar)
+            Using sw As New StreamWriter(filename, pPridat, Kodovanie(pKodovanie))
+                sw.Write(Text)
+            End Using
+            Return True
+        Catch ex As Exception
+            Trace.WriteLine($"StrToFile {filename}: {ex.Message}")
+            Return False
+        End Try
+    End Function
+
+    ''' <summary> Zapíše bajty do súboru (pridá na koniec, ak pPridat); chýbajúci priečinok vytvorí. </summary>
+    Public Function StrToFile(ByVal Data As Byte(), ByVal filename As String, Optional ByVal pPridat As Boolean = False) As Boolean
+        Try
+            Dim adresar As String = Path.GetDirectoryName(Path.GetFullPath(filename))
+            If Not String.IsNullOrEmpty(adresar) Then Directory.CreateDirectory(adresar)
+            Using fs As New FileStream(filename, If(pPridat, FileMode.Append, FileMode.Create), FileAccess.Write)
+                If Data IsNot Nothing Then fs.Write(Data, 0, Data.Length)
+            End Using
+            Return True
+        Catch ex As Exception
+            Trace.WriteLine($"StrToFile {filename}: {ex.Message}")
+            Return False
+        End Try
+    End Function
+
+    ''' <summary> Obsah textového súboru (Windows-1250, ak nie je udané iné kódovanie alebo BOM). </summary>
+    Public Function FileToStr(ByVal filename As String, Optional ByVal pKodovanie As Encoding = Nothing) As String
+        Using sr As New StreamReader(filename, If(pKodovanie, PredvoleneKodovanie), True)
+            Return sr.ReadToEnd
+        End Using
+    End Function
+
+    ''' <summary> Obsah súboru ako bajty. </summary>
+    Public Function FileToByte(ByVal filename As String) As Byte()
+        Return File.ReadAllBytes(filename)
+    End Function
+
+    ''' <summary> Zmaže súbor, ak existuje (aj keď je iba na čítanie). True, keď súbor už nie je. </summary>
+    Public Function SuborVymaz(ByVal filename As String) As Boolean
+        Try
+            If File.Exists(filename) Then
+                File.SetAttributes(filename, FileAttributes.Normal)
+                File.Delete(filename)
+            End If
+            Return Not File.Exists(filename)
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    ''' <summary> Kontrolný súčet (MD5, hexadecimálne) obsahu súboru. </summary>
+    Public Function Hash(ByVal filename As String) As String
+        Using md5 As MD5 = MD5.Create, fs As FileStream = File.OpenRead(filename)
+            Return BitConverter.ToString(md5.ComputeHash(fs)).Replace("-", "")
+        End Using
+    End Function
+
+End Module
