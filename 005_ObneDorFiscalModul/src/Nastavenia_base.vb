@@ -30,6 +30,9 @@ Public Class Nastavenia
     ''' <remarks></remarks>
     Private _printTransactionID As Int32 = 0
 
+    ' Added from part 037's copy of this class: logs every request/response of the TCP driver.
+    Public Property EnableTcpLog As Integer = 1
+
     ''' <summary>
     ''' Uloz saves every public readable property and Nacitaj loads every writable one. A new
     ''' property therefore becomes a setting, and its type must be one that GetValueFromNodeList
