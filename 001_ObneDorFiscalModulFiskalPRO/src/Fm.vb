@@ -836,7 +836,7 @@ Public Class FM
         Get
             If _pokladna?.JeInicializovana <> True Then Return 0
             If Not OK Then Return 0
-            Return _pokladna.PokladnicnyDokladBuilder.PolozkyDph(pDphIndex)
+            Return _pokladna.PokladnicnyDokladBuilder.PolozkyDph.Zaklad(pDphIndex)
         End Get
     End Property
     Public ReadOnly Property Paragon_PolozkaDph_Dph(pDphIndex As Char) As Decimal

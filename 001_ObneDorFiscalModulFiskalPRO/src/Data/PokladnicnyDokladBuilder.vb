@@ -94,7 +94,7 @@ Namespace Data
             ' CenaValidacia checks only the rounded product. The line itself stores mnozstvo and
             ' jednotkovaCena, not this value.
             Dim cena = Ostatne.Round(mnozstvo * jednotkovaCena, 2)
-            Dim validacia As IValidujData() = {
+            Dim validacneData As IValidujData() = {
                 ValidujData(Of String).Vytvor(AddressOf Validacia.IdValidacia, id),
                 ValidujData(Of String).Vytvor(AddressOf Validacia.NazovValidacia, nazov),
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.MnozstvoValidacia, mnozstvo),
@@ -102,7 +102,7 @@ Namespace Data
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.CenaValidacia, cena)
                 }
             ' When validation fails, nothing is added and the totals stay as they were.
-            If Validacia.Validuj(validacia) Then
+            If Validacia.Validuj(validacneData) Then
                 PridajPolozku(TypPolozka.Normalna, id, nazov, mnozstvo, mernaJednotka, jednotkovaCena, dphIndex, poznamka, String.Empty)
             Else
                 Return False
@@ -117,7 +117,7 @@ Namespace Data
         ''' </summary>
         Public Function PridajStorno(id As String, nazov As String, mnozstvo As Decimal, mernaJednotka As String, jednotkovaCena As Decimal, dphIndex As Char, referenciaVratenie As String, poznamka As String) As Boolean
             Dim cena = Ostatne.Round(mnozstvo * jednotkovaCena, 2)
-            Dim validacia As IValidujData() = {
+            Dim validacneData As IValidujData() = {
                 ValidujData(Of String).Vytvor(AddressOf Validacia.IdValidacia, id),
                 ValidujData(Of String).Vytvor(AddressOf Validacia.NazovValidacia, nazov),
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.MnozstvoValidacia, mnozstvo),
@@ -125,7 +125,7 @@ Namespace Data
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.CenaValidacia, cena),
                 ValidujData(Of String).Vytvor(AddressOf Validacia.ReferenciaValidacia, referenciaVratenie)
                 }
-            If Validacia.Validuj(validacia) Then
+            If Validacia.Validuj(validacneData) Then
                 PridajPolozku(TypPolozka.Storno, id, nazov, mnozstvo, mernaJednotka, jednotkovaCena, dphIndex, poznamka, referenciaVratenie)
             Else
                 Return False
@@ -136,14 +136,14 @@ Namespace Data
 
         Public Function PridajZapornuPolozku(id As String, nazov As String, mnozstvo As Decimal, mernaJednotka As String, jednotkovaCena As Decimal, dphIndex As Char, poznamka As String) As Boolean
             Dim cena = Ostatne.Round(mnozstvo * jednotkovaCena, 2)
-            Dim validacia As IValidujData() = {
+            Dim validacneData As IValidujData() = {
                 ValidujData(Of String).Vytvor(AddressOf Validacia.IdValidacia, id),
                 ValidujData(Of String).Vytvor(AddressOf Validacia.NazovValidacia, nazov),
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.MnozstvoValidacia, mnozstvo),
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.JednotkovaCenaValidacia, jednotkovaCena),
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.CenaValidacia, cena)
                 }
-            If Validacia.Validuj(validacia) Then
+            If Validacia.Validuj(validacneData) Then
                 ' The last argument fills the referenciaVratenie slot with display text, not with
                 ' a real reference.
                 PridajPolozku(TypPolozka.Zaporna, id, nazov, mnozstvo, mernaJednotka, jednotkovaCena, dphIndex, poznamka, "  ***záporná položka")
@@ -160,14 +160,14 @@ Namespace Data
         ''' </summary>
         Public Function PridajZlavu(id As String, nazov As String, mnozstvo As Decimal, mernaJednotka As String, jednotkovaCena As Decimal, dphIndex As Char, poznamka As String) As Boolean
             Dim cena = Ostatne.Round(mnozstvo * jednotkovaCena, 2)
-            Dim validacia As IValidujData() = {
+            Dim validacneData As IValidujData() = {
                 ValidujData(Of String).Vytvor(AddressOf Validacia.IdValidacia, id),
                 ValidujData(Of String).Vytvor(AddressOf Validacia.NazovValidacia, nazov),
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.MnozstvoValidacia, mnozstvo),
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.JednotkovaCenaValidacia, jednotkovaCena),
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.CenaValidacia, cena)
                 }
-            If Validacia.Validuj(validacia) Then
+            If Validacia.Validuj(validacneData) Then
                 PridajPolozku(TypPolozka.Zlava, id, nazov, mnozstvo, mernaJednotka, jednotkovaCena, dphIndex, poznamka, String.Empty)
             Else
                 Return False
@@ -178,14 +178,14 @@ Namespace Data
 
         Public Function PridajPrirazku(id As String, nazov As String, mnozstvo As Decimal, mernaJednotka As String, jednotkovaCena As Decimal, dphIndex As Char, poznamka As String) As Boolean
             Dim cena = Ostatne.Round(mnozstvo * jednotkovaCena, 2)
-            Dim validacia As IValidujData() = {
+            Dim validacneData As IValidujData() = {
                 ValidujData(Of String).Vytvor(AddressOf Validacia.IdValidacia, id),
                 ValidujData(Of String).Vytvor(AddressOf Validacia.NazovValidacia, nazov),
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.MnozstvoValidacia, mnozstvo),
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.JednotkovaCenaValidacia, jednotkovaCena),
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.CenaValidacia, cena)
                 }
-            If Validacia.Validuj(validacia) Then
+            If Validacia.Validuj(validacneData) Then
                 PridajPolozku(TypPolozka.Prirazka, id, nazov, mnozstvo, mernaJednotka, jednotkovaCena, dphIndex, poznamka, "  ***prirážka položka")
             Else
                 Return False
@@ -200,7 +200,7 @@ Namespace Data
         ''' </summary>
         Public Function PridajVratnyObal(id As String, nazov As String, mnozstvo As Decimal, mernaJednotka As String, jednotkovaCena As Decimal, poznamka As String) As Boolean
             Dim cena = Ostatne.Round(mnozstvo * jednotkovaCena, 2)
-            Dim validacia As IValidujData() = {
+            Dim validacneData As IValidujData() = {
                 ValidujData(Of Boolean).Vytvor(AddressOf Validacia.VratnyObalValidacia, _pokladnaNastavenie.JeMoznyPredajVratneObaly),
                 ValidujData(Of String).Vytvor(AddressOf Validacia.IdValidacia, id),
                 ValidujData(Of String).Vytvor(AddressOf Validacia.NazovValidacia, nazov),
@@ -208,7 +208,7 @@ Namespace Data
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.JednotkovaCenaValidacia, jednotkovaCena),
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.CenaValidacia, cena)
                 }
-            If Validacia.Validuj(validacia) Then
+            If Validacia.Validuj(validacneData) Then
                 ' The VAT index is always "D", whatever the caller wants. ObalVratenie lines are
                 ' subtracted from the bucket.
                 PridajPolozku(TypPolozka.ObalVratenie, id, nazov, mnozstvo, mernaJednotka, jednotkovaCena, "D"c, poznamka, String.Empty)
@@ -224,14 +224,14 @@ Namespace Data
         ''' </summary>
         Public Function PridajOpravaPriBlokovani(id As String, nazov As String, mnozstvo As Decimal, mernaJednotka As String, jednotkovaCena As Decimal, dphIndex As Char, poznamka As String) As Boolean
             Dim cena = Ostatne.Round(mnozstvo * jednotkovaCena, 2)
-            Dim validacia As IValidujData() = {
+            Dim validacneData As IValidujData() = {
                 ValidujData(Of String).Vytvor(AddressOf Validacia.IdValidacia, id),
                 ValidujData(Of String).Vytvor(AddressOf Validacia.NazovValidacia, nazov),
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.MnozstvoValidacia, mnozstvo),
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.JednotkovaCenaValidacia, jednotkovaCena),
                 ValidujData(Of Decimal).Vytvor(AddressOf Validacia.CenaValidacia, cena)
                 }
-            If Validacia.Validuj(validacia) Then
+            If Validacia.Validuj(validacneData) Then
                 PridajPolozku(TypPolozka.OpravaPriBlokovani, id, nazov, mnozstvo, mernaJednotka, jednotkovaCena, dphIndex, poznamka, "  ***opravná položka")
             Else
                 Return False
@@ -245,11 +245,11 @@ Namespace Data
         ''' </summary>
         Public Function PridajUhradaFaPolozku(id As String, nazov As String, jednotkovaCena As Decimal, poznamka As String) As Boolean
             Dim cena = Ostatne.Round(1 * jednotkovaCena, 2)
-            Dim validacia As IValidujData() = {
+            Dim validacneData As IValidujData() = {
                 ValidujData(Of String).Vytvor(AddressOf Validacia.IdValidacia, id),
                 ValidujData(Of String).Vytvor(AddressOf Validacia.NazovValidacia, nazov)
                 }
-            If Validacia.Validuj(validacia) Then
+            If Validacia.Validuj(validacneData) Then
                 PridajPolozku(TypPolozka.Normalna, id, nazov, 1, String.Empty, jednotkovaCena, "E"c, poznamka, String.Empty)
             Else
                 Return False
@@ -258,11 +258,11 @@ Namespace Data
         End Function
 
         Public Function PridajPoznamku(id As String, nazov As String) As Boolean
-            Dim validacia As IValidujData() = {
+            Dim validacneData As IValidujData() = {
                 ValidujData(Of String).Vytvor(AddressOf Validacia.IdValidacia, id),
                 ValidujData(Of String).Vytvor(AddressOf Validacia.NazovValidacia, nazov)
                 }
-            If Validacia.Validuj(validacia) Then
+            If Validacia.Validuj(validacneData) Then
                 ' A note has quantity and price 0, so it adds nothing to the total. It still
                 ' creates a "C" entry in PolozkyDph.
                 PridajPolozku(TypPolozka.Poznamka, id, nazov, 0, String.Empty, 0, "C"c, String.Empty, String.Empty)
@@ -350,12 +350,12 @@ Namespace Data
                 Platidla.Inicializacia(SumaCelkom)
                 Platidla.PridatHotovost(SumaCelkom)
             End If
-            Dim validacia As IValidujData() = {
+            Dim validacneData As IValidujData() = {
                 ValidujData(Of IReadOnlyCollection(Of TovarovaPolozka)).Vytvor(AddressOf Validacia.PolozkyValidacia, Polozky)
                 }
             ' Returns Nothing when PolozkyValidacia rejects the items, so callers must check the
             ' result.
-            If Validacia.Validuj(validacia) Then
+            If Validacia.Validuj(validacneData) Then
                 ' ToList copies the item list, so later adds do not reach this receipt. PolozkyDph
                 ' and Platidla are passed as the same instances.
                 Dim pd = New PokladnicnyDoklad(_typDokladu, _referencia, _identifikacneUdajePodnikatela, datumVytvorenia, Polozky.ToList, PolozkyDph, Platidla, _textHlavicky, _textPaticky)

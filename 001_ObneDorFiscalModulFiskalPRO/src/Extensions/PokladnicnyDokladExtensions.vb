@@ -9,6 +9,7 @@ Module PokladnicnyDokladExtensions
     ''' Any TypDokladu value not listed here is sent as TransactionType.InyDoklad instead of
     ''' failing.
     ''' </summary>
+    <Extension()>
     Public Function DajTypTransakcie(aPokladnicnyDoklad As PokladnicnyDoklad) As TransactionType
         Select Case aPokladnicnyDoklad.TypDokladu
             Case TypDokladu.PredajnyDoklad : Return TransactionType.Predaj
@@ -26,6 +27,7 @@ Module PokladnicnyDokladExtensions
     ''' Zaporna, Prirazka and OpravaPriBlokovani all map to AddedTo, so the item type alone does not
     ''' tell them apart. Any other value throws, which stops the whole receipt.
     ''' </summary>
+    <Extension()>
     Public Function DajTypPolozky(aTovarovaPolozka As TovarovaPolozka) As FtItemType
         Select Case aTovarovaPolozka.Typ
             Case TypPolozka.Normalna : Return FtItemType.TiltThanWorth
@@ -42,6 +44,7 @@ Module PokladnicnyDokladExtensions
     ''' <summary>
     ''' Only Normalna is not netto. An unrecognised type also returns False.
     ''' </summary>
+    <Extension()>
     Public Function DajJeNettoPolozka(aTovarovaPolozka As TovarovaPolozka) As Boolean
         Select Case aTovarovaPolozka.Typ
             Case TypPolozka.Normalna : Return False
@@ -58,6 +61,7 @@ Module PokladnicnyDokladExtensions
     ''' <summary>
     ''' This matches DajJeNettoPolozka except for Prirazka, which is netto but not negative.
     ''' </summary>
+    <Extension()>
     Public Function DajJeZapornaPolozka(aTovarovaPolozka As TovarovaPolozka) As Boolean
         Select Case aTovarovaPolozka.Typ
             Case TypPolozka.Normalna : Return False
@@ -88,6 +92,7 @@ Module PokladnicnyDokladExtensions
         Return If(aPlatba.TypPlatby = ObneDor.FiscalModul.FiskalPRO.Data.TypPlatby.Prijem, FPayType.Valuta, FPayType.Vratenie)
     End Function
 
+    <Extension()>
     Public Function DajTypPlatby(aPlatba As Platidla.Platidlo) As FPayType
         ' A zero amount counts as Valuta. Only strictly negative amounts become Vratenie.
         Return If(aPlatba.Ciastka >= 0, FPayType.Valuta, FPayType.Vratenie)
@@ -105,6 +110,7 @@ Module PokladnicnyDokladExtensions
         End Select
     End Function
 
+    <Extension()>
     Public Function DajTypDigitalnejPlatby(aPlatba As Platidla.Platidlo, pPokladna As Pokladna) As FPAYDigitalType
         ' This follows the same rules as the Platba overload, keyed on Platidlo.Typ.
         If pPokladna.SuMoznePlatbyQrKodom().Item1 = False Then Return FPAYDigitalType.Undefined

@@ -3,7 +3,11 @@ namespace ObneDor.FiskalPRO.Models
     public enum FPayType
     {
         Payment = 0,
-        Refund = 1
+        Refund = 1,
+        // Names the FiskalPRO driver (part 001) uses: cash and income are payments, Vratenie a refund.
+        Cash = Payment,
+        Valuta = Payment,
+        Vratenie = Refund,
     }
 
     public enum FPAYDigitalType
@@ -15,7 +19,11 @@ namespace ObneDor.FiskalPRO.Models
         /// </summary>
         NonActive = -1000,
         Card = 2,
-        QR = 101
+        QR = 101,
+        // Names the FiskalPRO driver uses: Undefined (no digital payments on the device) sends no
+        // FPAYT, like NonActive; QRCode is QR.
+        Undefined = NonActive,
+        QRCode = QR,
     }
 
     public enum FiskalProTyp
@@ -23,6 +31,14 @@ namespace ObneDor.FiskalPRO.Models
         none = 0,
         TX = 1,
         Android = 2,
+        // T6 and FACR name the TX register (FiskalProModelZariadenia.T6), SERV the Android one
+        // (N86); the program (041) creates the driver with FACR or SERV. FiskalPRO and PVODisplay
+        // are the driver's other device kinds, which this library does not talk to.
+        T6 = TX,
+        FACR = TX,
+        SERV = Android,
+        FiskalPRO = 3,
+        PVODisplay = 4,
     }
 
     public enum FiskalProModelZariadenia 
@@ -38,6 +54,12 @@ namespace ObneDor.FiskalPRO.Models
         prehladova = 1,
         intervalova = 2,
         detailna = 3,
+        // Names the FiskalPRO driver uses: daily (Z), running/period (X), interval and detailed.
+        DennaUzavierka = denna,
+        Priebezna = prehladova,
+        ObdobnaUzavierka = prehladova,
+        IntervalovaUzavierka = intervalova,
+        DetailnaUzavierka = detailna,
     }
 
     /// <summary>

@@ -10,6 +10,18 @@ namespace ObneDor.FiskalPRO.Models
         MoneyIn = 20,
         MoneyOut = 21,
         NonFiscalDocument = 30,
+        // Names the FiskalPRO driver (part 001) uses; the values follow its TypDokladu.
+        Predaj = SalesDocument,
+        StornoPredaja = StornoSalesDocument,
+        Navrat = Return,
+        UhradaFaktury = Invoice,
+        StornoUhradyFaktury = StornoInvoice,
+        VlozeniePenazi = MoneyIn,
+        Deposit = MoneyIn,
+        VyberPenazi = MoneyOut,
+        Withdrawal = MoneyOut,
+        InyDoklad = NonFiscalDocument,
+        FreeLine = NonFiscalDocument,
     }
 
     /// <summary>
@@ -23,6 +35,11 @@ namespace ObneDor.FiskalPRO.Models
         Declined = 18,
         AlreadyAccepted = 6,
         NotAllowed = 12,
+        // Names the FiskalPRO driver uses for the FTCLOSE reply: 6 (ACK) closed, 1 (paper out:
+        // printed once paper is in, the document counts as closed), 5 (last document cancelled).
+        Ok = 6,
+        OkReportWasPrinted = 1,
+        Cancelled = 5,
     }
 
     /// <summary>
@@ -37,6 +54,13 @@ namespace ObneDor.FiskalPRO.Models
         Discount = 14,
         Advance = 15,
         Voucher = 16,
+        // Names the FiskalPRO driver uses: sale (K), returned goods (V), correction (O), discount
+        // (Z), returned packaging (VO).
+        TiltThanWorth = Positive,
+        Credited = Returned,
+        AddedTo = Correction,
+        ReduceFrom = Discount,
+        Paid = ReturnedContainer,
     }
 
     /// <summary>
