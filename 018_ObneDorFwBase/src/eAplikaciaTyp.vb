@@ -26,4 +26,19 @@ Public Enum eAplikaciaTyp
     WebEcoSun = 110
     Finstat = 200
     Monitor = 901
+    ' Members used by part 029 (ObneDor.Fw.Data).
+    Data = 1001
+    oAplikacna = 1002
+    SunStd = 1003
+    Nedefinovana = 1004
+    WindowServices = 1005
+    Obnedor = 1006
+    Vsetky = 1007
+    Lokalne = 1008
+    Sluzobne = 1009
+    CommonDataBase = 1010
+    Nezadané = 1011
+    Main = 1012
+    Ecosun_Fw = 1013
+    Core = 1014
 End Enum

@@ -13,6 +13,7 @@ namespace DevExpress.Data.Filtering
     {
         enum K { End, Ident, Prop, Str, Num, Date, Guid, Param, Op, LPar, RPar, Comma, LBr, RBr, Dot }
         struct Tok { public K Kind; public string Text; public object Value; }
+        static readonly HashSet<string> Keywords = new HashSet<string>(StringComparer.OrdinalIgnoreCase) { "And", "Or", "Not", "In", "Like", "Is", "Between", "Null", "True", "False" };
         readonly List<Tok> toks = new List<Tok>();
         readonly object[] pars;
         int pos, parIndex;
@@ -60,7 +61,7 @@ namespace DevExpress.Data.Filtering
                 {
                     // a bracket after a property/closing bracket opens a collection condition, else it is a property name
                     var prev = toks.Count > 0 ? toks[toks.Count - 1].Kind : K.End;
-                    if (prev == K.Prop || prev == K.RBr || (prev == K.Ident && false)) { toks.Add(new Tok { Kind = K.LBr }); i++; continue; }
+                    if (prev == K.Prop || prev == K.RBr || (prev == K.Ident && !Keywords.Contains(toks[toks.Count - 1].Text))) { toks.Add(new Tok { Kind = K.LBr }); i++; continue; }
                     int e = s.IndexOf(']', i); if (e < 0) throw new CriteriaParserException("Unterminated [ in criteria: " + s);
                     toks.Add(new Tok { Kind = K.Prop, Text = s.Substring(i + 1, e - i - 1) }); i = e + 1; continue;
                 }

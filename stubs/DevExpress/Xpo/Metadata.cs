@@ -142,6 +142,7 @@ namespace DevExpress.Xpo.Metadata
         public IEnumerable<XPClassInfo> GetAllClassesAssignable() => Dictionary.Classes.Where(c => c.IsAssignableTo(this));
         public override string ToString() => FullName;
         public string GetFullName() => FullName;
+        public void AddMember(XPMemberInfo member) { if (!OwnMembers.Contains(member)) OwnMembers.Add(member); }
         public virtual XPMemberInfo CreateMember(string propertyName, Type propertyType, params Attribute[] attributes)
         {
             var m = new CustomMemberInfo(this, propertyName, propertyType, attributes);
@@ -220,6 +221,8 @@ namespace DevExpress.Xpo.Metadata
     public abstract class XPMemberInfo : XPTypeInfo
     {
         protected XPMemberInfo(XPClassInfo owner) { Owner = owner; }
+        protected XPMemberInfo(XPClassInfo owner, bool isPersistent) { Owner = owner; IsPersistent = isPersistent; }
+        protected virtual bool CanPersist => IsPersistent;
         public XPClassInfo Owner { get; }
         public abstract string Name { get; }
         public abstract Type MemberType { get; }
@@ -270,10 +273,10 @@ namespace DevExpress.Xpo.Metadata
         public abstract void SetValue(object theObject, object theValue);
         public object GetStoreValue(object theObject) { var v = GetValue(theObject); return Converter != null ? Converter.ConvertToStorageType(v) : v; }
         public void SetStoreValue(object theObject, object value) { SetValue(theObject, Converter != null ? Converter.ConvertFromStorageType(value) : value); }
-        public bool GetModified(object theObject) => theObject is PersistentBase pb && pb.modifiedOld.ContainsKey(Name);
-        public object GetOldValue(object theObject) => theObject is PersistentBase pb && pb.modifiedOld.TryGetValue(Name, out var v) ? v : GetValue(theObject);
-        public void SetModified(object theObject, object oldValue) { if (theObject is PersistentBase pb && !pb.modifiedOld.ContainsKey(Name)) pb.modifiedOld[Name] = oldValue; }
-        public void ResetModified(object theObject) { (theObject as PersistentBase)?.modifiedOld.Remove(Name); }
+        public virtual bool GetModified(object theObject) => theObject is PersistentBase pb && pb.modifiedOld.ContainsKey(Name);
+        public virtual object GetOldValue(object theObject) => theObject is PersistentBase pb && pb.modifiedOld.TryGetValue(Name, out var v) ? v : GetValue(theObject);
+        public virtual void SetModified(object theObject, object oldValue) { if (theObject is PersistentBase pb && !pb.modifiedOld.ContainsKey(Name)) pb.modifiedOld[Name] = oldValue; }
+        public virtual void ResetModified(object theObject) { (theObject as PersistentBase)?.modifiedOld.Remove(Name); }
         public bool IsMappingClass(XPClassInfo ci) => Owner == ci;
         public IEnumerable<XPMemberInfo> SubMembers => Enumerable.Empty<XPMemberInfo>();
         internal DBColumn MakeColumn()

@@ -136,7 +136,7 @@ namespace DevExpress.Xpo
         {
             if (!collections.TryGetValue(propertyName, out var c))
             {
-                c = new XPCollection<T>(session, this, ClassInfo.GetMember(propertyName));
+                c = CreateCollection<T>(ClassInfo.GetMember(propertyName));
                 collections[propertyName] = c;
             }
             return (XPCollection<T>)c;
@@ -145,11 +145,13 @@ namespace DevExpress.Xpo
         {
             if (!collections.TryGetValue(propertyName, out var c))
             {
-                c = new XPCollection(session, this, ClassInfo.GetMember(propertyName));
+                c = CreateCollection(ClassInfo.GetMember(propertyName));
                 collections[propertyName] = c;
             }
             return (XPCollection)c;
         }
+        protected virtual XPCollection<T> CreateCollection<T>(XPMemberInfo property) where T : class => new XPCollection<T>(session, this, property);
+        protected virtual XPCollection CreateCollection(XPMemberInfo property) => new XPCollection(session, this, property);
         protected virtual void OnLoading() { }
         protected virtual void OnLoaded() { }
         protected virtual void OnSaving() { }

@@ -1,0 +1,54 @@
+// Stands in for small DevExpress.Data types the data framework uses: the resource-backed display-name
+// attribute, DefaultBoolean and the display-name provider interface.
+using System;
+using System.Resources;
+
+namespace System.ComponentModel
+{
+    /// <summary>A display name read from a resource file next to the given type, else the default text.</summary>
+    [AttributeUsage(AttributeTargets.All)]
+    public class DXDisplayNameAttribute : DisplayNameAttribute
+    {
+        readonly Type resourceFinder; readonly string resourceFile, resourceName, defaultName;
+        public DXDisplayNameAttribute(Type resourceFinder, string resourceName) : this(resourceFinder, null, resourceName, resourceName) { }
+        public DXDisplayNameAttribute(Type resourceFinder, string resourceFile, string resourceName) : this(resourceFinder, resourceFile, resourceName, resourceName) { }
+        public DXDisplayNameAttribute(Type resourceFinder, string resourceFile, string resourceName, string defaultDisplayName) : base(defaultDisplayName)
+        { this.resourceFinder = resourceFinder; this.resourceFile = resourceFile; this.resourceName = resourceName; defaultName = defaultDisplayName; }
+        public override string DisplayName
+        {
+            get
+            {
+                try
+                {
+                    if (resourceFinder != null && resourceFile != null)
+                    {
+                        var asm = resourceFinder.Assembly;
+                        foreach (var n in asm.GetManifestResourceNames())
+                            if (n.EndsWith("." + resourceFile + ".resources", StringComparison.OrdinalIgnoreCase))
+                            {
+                                var s = new ResourceManager(n.Substring(0, n.Length - ".resources".Length), asm).GetString(resourceName);
+                                if (!string.IsNullOrEmpty(s)) return s;
+                            }
+                    }
+                }
+                catch { }
+                return defaultName ?? resourceName;
+            }
+        }
+    }
+}
+
+namespace DevExpress.Utils
+{
+    public enum DefaultBoolean { True, False, Default }
+}
+
+namespace DevExpress.Data
+{
+    public interface IDisplayNameProvider
+    {
+        string GetDataSourceDisplayName();
+        string GetFieldDisplayName(string[] fieldAccessors);
+    }
+    public enum UnboundColumnType { Bound, Integer, Decimal, DateTime, String, Boolean, Object }
+}
