@@ -105,7 +105,7 @@ Public Class AplikaciaAttribute
     ''' AllowMultiple lets one class be declared for several applications.
     ''' </summary>
     Public Typ As eAplikaciaTyp
-    Public Sub New(TypAplikacie As eAplikaciaTyp)
+    Public Sub New(Optional TypAplikacie As eAplikaciaTyp = eAplikaciaTyp.All)
         Typ = TypAplikacie
     End Sub
 End Class

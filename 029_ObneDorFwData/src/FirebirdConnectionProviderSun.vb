@@ -17,7 +17,7 @@ Public Class FirebirdConnectionProviderSun
 	''' Sizes 1 to 4000 become UTF8 varchar with case-insensitive collation; size 0 or anything
 	''' above 4000 becomes an unbounded text blob.
 	''' </summary>
-	Protected Overrides Function GetSqlCreateColumnTypeForString(table As DBTable, column As DBColumn) As String
+	Protected Overrides Function GetSqlCreateColumnTypeForString(table As DBTable, column As DevExpress.Xpo.DB.DBColumn) As String
 		If column.Size > 0 AndAlso column.Size <= 4000 Then
 			Return String.Format("char varying ({0}) CHARACTER SET UTF8 COLLATE UNICODE_CI", column.Size.ToString(CultureInfo.InvariantCulture))
 		End If
@@ -126,10 +126,10 @@ Public Class FirebirdConnectionProviderSun
 		Return New RawDataAdapterFB(laplikacadata, Me)
 	End Function
 
-	Public Function DajSqlCreateColumnType(oDBTable As DBTable, lDBColumn As DBColumn) As String Implements IRawDB.DajSqlCreateColumnType
+	Public Function DajSqlCreateColumnType(oDBTable As DBTable, lDBColumn As DevExpress.Xpo.DB.DBColumn) As String Implements IRawDB.DajSqlCreateColumnType
 		Return MyBase.GetSqlCreateColumnType(oDBTable, lDBColumn)
 	End Function
-	Public Function DajSqlDbType(lDBColumn As DBColumn) As DbType Implements IRawDB.DajSqlDbType
+	Public Function DajSqlDbType(lDBColumn As DevExpress.Xpo.DB.DBColumn) As DbType Implements IRawDB.DajSqlDbType
 		Dim ltypdbcolumn As DBColumnType = lDBColumn.ColumnType
 		' Char with size 0 maps to String instead of the base mapping.
 		If (lDBColumn.ColumnType = DBColumnType.Char) And lDBColumn.Size = 0 Then

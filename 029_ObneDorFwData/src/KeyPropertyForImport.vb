@@ -7,7 +7,7 @@ Public Class KeyPropertyForImport
     ''' <summary>
     ''' The array is stored by reference, so later changes to the caller's array show here.
     ''' </summary>
-    Sub New(pProperties() As String)
+    Sub New(ParamArray pProperties() As String)
         Properties = pProperties
     End Sub
 End Class

@@ -19,7 +19,7 @@ Public Class RawDataAdapterFB
 	End Function
 
 	''' <exclude/>
-	Public Overrides Function GetColumnType(lDbColumn As DBColumn) As Type
+	Public Overrides Function GetColumnType(lDbColumn As DevExpress.Xpo.DB.DBColumn) As Type
 		Dim ltyp As Type
 		' The type name comes from the enum name, so Int32 gives System.Int32. A name with no
 		' System type yields Nothing.
@@ -86,7 +86,7 @@ Public Class RawDataAdapterFB
 		lSqladapter.DeleteCommand = FbmyDeleteSqlCommand
 	End Sub
 
-	Private Function GetMyparam1(lDbType As DbType, lMyDatarowSize As Integer, myDatarow As DBColumn) As FbParameter
+	Private Function GetMyparam1(lDbType As DbType, lMyDatarowSize As Integer, myDatarow As DevExpress.Xpo.DB.DBColumn) As FbParameter
 		Dim lfbmyParameter As FbParameter
 		' A size-0 Char column is bound as a single-character Firebird Char.
 		If (myDatarow.ColumnType = DBColumnType.Char) And (myDatarow.Size = 0) Then

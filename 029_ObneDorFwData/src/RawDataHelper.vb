@@ -82,7 +82,7 @@ Public Class RawDataHelper
     ''' <summary>
     ''' lfieldname  DBColumn z OBtable
     ''' </summary>
-    Public Function DajDbColumn(lfieldname As String) As DBColumn
+    Public Function DajDbColumn(lfieldname As String) As DevExpress.Xpo.DB.DBColumn
         Dim oDBColumn As DBColumn = Nothing
 
         For Each item As DBColumn In oDBTable.Columns
