@@ -269,7 +269,7 @@ Public Class MailyGoogle
         Select Case pFormatTelo
             Case eMailyFormatTela.Plain
                 sprava.BodyText = pTelo
-            Case eMailyFormatTela.Html, eMailyFormatTela.HtmlFree
+            Case eMailyFormatTela.Html
                 sprava.BodyHtml = pTelo
         End Select
         ' Values outside 0 to 2 leave the default priority.

@@ -3,6 +3,7 @@
 ''' </summary>
 Public Enum eMailyFormatTela
     PlainText = 0
+    Plain = PlainText
     Html = 1
     Rtf = 2
 End Enum

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Values are grouped: 0-7 base methods, 11-61 All variants, 101-502 Sys variants, and 901-903
+''' Values are grouped: 0-8 base methods, 11-81 All and Global variants, 101-701 Sys variants, and 901-903
 ''' settings scopes. Add new members inside their group.
 ''' </summary>
 Public Enum eMailySposobOdoslania
@@ -19,6 +19,11 @@ Public Enum eMailySposobOdoslania
 
     NovyOutlook = 7
 
+    Exchange = 8
+
+    ''' <summary> Názov, pod ktorým nastavenia uvádzajú odosielanie cez Google. </summary>
+    GoogleMail = 5
+
     '--------------------------------------------------------------
 
     SmtpAll = 11
@@ -35,6 +40,22 @@ Public Enum eMailySposobOdoslania
 
     NovyOutlookAll = 61
 
+    ' Global variants: the method taken from the global (shared) setting. They are not the All
+    ' variants, so JeNovyOutlook gives False for NovyOutlookGlobal.
+    SmtpGlobal = 12
+
+    OutlookGlobal = 22
+
+    RedemptionGlobal = 32
+
+    GoogleMailGlobal = 53
+
+    Microsoft365Global = 54
+
+    NovyOutlookGlobal = 62
+
+    ExchangeGlobal = 81
+
     '--------------------------------------------------------------
     SmtpSys = 101
 
@@ -44,6 +65,14 @@ Public Enum eMailySposobOdoslania
     GoogleSys = 501
 
     Microsoft365Sys = 502
+
+    NovyOutlookSys = 701
+
+    ' The names the settings resolution uses for the Sys variants.
+    SmtpSystem = SmtpSys
+    GoogleMailSystem = GoogleSys
+    Microsoft365System = Microsoft365Sys
+    NovyOutlookSystem = NovyOutlookSys
 
     '--------------------------------------------------------------
 
