@@ -46,30 +46,19 @@ namespace WebServers.StandIn
     {
         private readonly TcpListener _listener = new TcpListener(IPAddress.Loopback, 0);
         private readonly Dictionary<string, IHttpHost> _hosts = new Dictionary<string, IHttpHost>(StringComparer.OrdinalIgnoreCase);
-        private readonly X509Certificate2 _cert;
+        private readonly StandInCertificate _cert;
         private volatile bool _stopped;
-        private readonly string _trustFile;
 
         public LoopbackProxy(params IHttpHost[] hosts)
         {
             foreach (var h in hosts) foreach (var name in h.Hosts) _hosts[name] = h;
-            _cert = SelfSignedCertificate.Create(_hosts.Keys);
-            // The runtime's TLS checks a server against the user's trusted roots (a folder of PEM files
-            // named by subject hash); the certificate of this run is put there while the proxy runs.
-            string trust = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), ".config", ".mono", "new-certs", "Trust");
-            Directory.CreateDirectory(trust);
-            for (int i = 0; ; i++)
-            {
-                _trustFile = Path.Combine(trust, SelfSignedCertificate.Hash + "." + i);
-                if (!File.Exists(_trustFile)) break;
-            }
-            File.WriteAllText(_trustFile, SelfSignedCertificate.Pem);
+            _cert = new StandInCertificate(_hosts.Keys);
             _listener.Start();
             Task.Run(AcceptLoop);
         }
 
         /// <summary>The certificate the tunnelled sessions present; a client trusts it for the run.</summary>
-        public X509Certificate2 Certificate => _cert;
+        public X509Certificate2 Certificate => _cert.Certificate;
 
         public int Port => ((IPEndPoint)_listener.LocalEndpoint).Port;
         public Uri Address => new Uri($"http://127.0.0.1:{Port}/");
@@ -99,7 +88,7 @@ namespace WebServers.StandIn
                         string host = first.Path.Split(':')[0];
                         WriteRaw(s, "HTTP/1.1 200 Connection established\r\n\r\n");
                         var ssl = new SslStream(s, false);
-                        ssl.AuthenticateAsServer(_cert, false, System.Security.Authentication.SslProtocols.Tls12, false);
+                        ssl.AuthenticateAsServer(_cert.Certificate, false, System.Security.Authentication.SslProtocols.Tls12, false);
                         while (true)
                         {
                             var req = ReadRequest(ssl, host);
@@ -195,14 +184,21 @@ namespace WebServers.StandIn
         public void Dispose()
         {
             _stopped = true; _listener.Stop();
-            try { File.Delete(_trustFile); } catch (IOException) { }
+            _cert.Dispose();
         }
     }
 
-    /// <summary>A certificate made for one run with the system's openssl (the runtime here cannot make one itself).</summary>
-    public static class SelfSignedCertificate
+    /// <summary>
+    /// A certificate for the given host names, made for one run with the system's openssl (the runtime here cannot
+    /// make one itself). The runtime's TLS checks a server against the user's trusted roots (a folder of PEM files
+    /// named by subject hash); the certificate is put there until Dispose.
+    /// </summary>
+    public sealed class StandInCertificate : IDisposable
     {
-        public static X509Certificate2 Create(IEnumerable<string> hostNames)
+        public X509Certificate2 Certificate { get; }
+        private readonly string _trustFile;
+
+        public StandInCertificate(IEnumerable<string> hostNames)
         {
             string dir = Path.Combine(Path.GetTempPath(), "standin-cert-" + Guid.NewGuid().ToString("N"));
             Directory.CreateDirectory(dir);
@@ -210,15 +206,19 @@ namespace WebServers.StandIn
             {
                 Run(dir, "req -x509 -newkey rsa:2048 -nodes -keyout k.pem -out c.pem -days 2 -subj /CN=standin.local -addext basicConstraints=critical,CA:TRUE -addext subjectAltName=" + string.Join(",", System.Linq.Enumerable.Select(hostNames, h => "DNS:" + h)));
                 Run(dir, "pkcs12 -export -out c.pfx -inkey k.pem -in c.pem -passout pass:standin -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1");
-                Hash = Run(dir, "x509 -in c.pem -noout -subject_hash").Trim();
-                Pem = File.ReadAllText(Path.Combine(dir, "c.pem"));
-                return new X509Certificate2(File.ReadAllBytes(Path.Combine(dir, "c.pfx")), "standin", X509KeyStorageFlags.Exportable);
+                string hash = Run(dir, "x509 -in c.pem -noout -subject_hash").Trim();
+                Certificate = new X509Certificate2(File.ReadAllBytes(Path.Combine(dir, "c.pfx")), "standin", X509KeyStorageFlags.Exportable);
+                string trust = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), ".config", ".mono", "new-certs", "Trust");
+                Directory.CreateDirectory(trust);
+                for (int i = 0; ; i++)
+                {
+                    _trustFile = Path.Combine(trust, hash + "." + i);
+                    if (!File.Exists(_trustFile)) break;
+                }
+                File.Copy(Path.Combine(dir, "c.pem"), _trustFile);
             }
             finally { try { Directory.Delete(dir, true); } catch { } }
         }
-
-        [ThreadStatic] internal static string Hash;
-        [ThreadStatic] internal static string Pem;
 
         private static string Run(string dir, string args)
         {
@@ -228,5 +228,7 @@ namespace WebServers.StandIn
             if (p.ExitCode != 0) throw new InvalidOperationException("openssl " + args.Split(' ')[0] + " failed: " + errTask.Result);
             return output;
         }
+
+        public void Dispose() { try { File.Delete(_trustFile); } catch (IOException) { } }
     }
 }
