@@ -40,6 +40,8 @@ namespace Rebex.Mail
             foreach (var a in Bcc) m.Bcc.Add(MailboxAddress.Parse(a.Address));
             m.Subject = Subject ?? "";
             m.Priority = Priority == MailPriority.High ? MessagePriority.Urgent : Priority == MailPriority.Low ? MessagePriority.NonUrgent : MessagePriority.Normal;
+            m.XPriority = Priority == MailPriority.High ? XMessagePriority.Highest : Priority == MailPriority.Low ? XMessagePriority.Lowest : XMessagePriority.Normal;
+            m.Importance = Priority == MailPriority.High ? MessageImportance.High : Priority == MailPriority.Low ? MessageImportance.Low : MessageImportance.Normal;
             var body = new BodyBuilder { TextBody = BodyText, HtmlBody = BodyHtml };
             foreach (var a in Attachments) body.Attachments.Add(a.FileName);
             m.Body = body.ToMessageBody();
