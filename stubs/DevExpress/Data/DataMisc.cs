@@ -1,5 +1,5 @@
 // Stands in for small DevExpress.Data types the data framework uses: the resource-backed display-name
-// attribute, DefaultBoolean and the display-name provider interface.
+// attribute and the display-name provider interface.
 using System;
 using System.Resources;
 
@@ -38,11 +38,6 @@ namespace System.ComponentModel
     }
 }
 
-namespace DevExpress.Utils
-{
-    public enum DefaultBoolean { True, False, Default }
-}
-
 namespace DevExpress.Data
 {
     public interface IDisplayNameProvider
@@ -51,4 +46,9 @@ namespace DevExpress.Data
         string GetFieldDisplayName(string[] fieldAccessors);
     }
     public enum UnboundColumnType { Bound, Integer, Decimal, DateTime, String, Boolean, Object }
+}
+
+namespace DevExpress.Data
+{
+    public enum ColumnSortOrder { None, Ascending, Descending }
 }

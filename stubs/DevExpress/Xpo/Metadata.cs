@@ -383,3 +383,15 @@ namespace DevExpress.Xpo.Metadata
         }
     }
 }
+
+namespace DevExpress.Xpo
+{
+    /// <summary>Stores a System.Drawing.Color as its ARGB integer.</summary>
+    public class ColorValueConverter : Metadata.ValueConverter
+    {
+        public override Type StorageType => typeof(int);
+        public override object ConvertToStorageType(object value) => value is System.Drawing.Color c ? (object)c.ToArgb() : null;
+        public override object ConvertFromStorageType(object value) => value == null ? System.Drawing.Color.Empty : System.Drawing.Color.FromArgb(System.Convert.ToInt32(value));
+    }
+
+}

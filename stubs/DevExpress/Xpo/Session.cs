@@ -219,8 +219,8 @@ namespace DevExpress.Xpo
 
         public event ObjectManipulationEventHandler ObjectSaving, ObjectSaved, ObjectDeleting, ObjectDeleted, ObjectLoaded, ObjectLoading;
         public event ObjectsManipulationEventHandler ObjectsSaved;
-        public event SessionManipulationEventHandler BeforeCommitTransaction, AfterCommitTransaction, BeforeRollbackTransaction, AfterRollbackTransaction, BeforeBeginTransaction, AfterBeginTransaction;
-        public event SessionOperationFailEventHandler FailedCommitTransaction;
+        public event SessionManipulationEventHandler BeforeFlushChanges, AfterFlushChanges, BeforeCommitTransaction, AfterCommitTransaction, BeforeRollbackTransaction, AfterRollbackTransaction, BeforeBeginTransaction, AfterBeginTransaction;
+        public event SessionOperationFailEventHandler FailedCommitTransaction, FailedFlushChanges;
         public event ObjectChangeEventHandler ObjectChanged;
 
         BaseDataLayer Base => DataLayer as BaseDataLayer;
@@ -542,6 +542,7 @@ namespace DevExpress.Xpo
         internal void FlushChanges()
         {
             if (committing) return;
+            BeforeFlushChanges?.Invoke(this, new SessionManipulationEventArgs(this));
             committing = true;
             var saved = new List<object>(); var deleted = new List<object>();
             try
@@ -652,11 +653,13 @@ namespace DevExpress.Xpo
                     (o as IXPObject)?.OnDeleted(); OnObjectDeleted(new ObjectManipulationEventArgs(this, o));
                 }
                 if (saved.Count > 0) ObjectsSaved?.Invoke(this, new ObjectsManipulationEventArgs(this, saved));
+                AfterFlushChanges?.Invoke(this, new SessionManipulationEventArgs(this));
             }
-            catch
+            catch (Exception e)
             {
                 foreach (var o in toSave) if (o is PersistentBase pb) pb.isSaving = false;
-                throw;
+                var a = new SessionOperationFailEventArgs(e); FailedFlushChanges?.Invoke(this, a);
+                if (!a.Handled) throw;
             }
             finally { committing = false; }
         }
