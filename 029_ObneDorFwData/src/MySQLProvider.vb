@@ -29,13 +29,13 @@ Public Class MySqlConnectionProviderSun
         Dim collation As String = GetCollationForCharset(charset) ' urči správny collation podľa charsetu
 
         ' Without a charset in the connection string, the base provider creates the database.
-        If LinqToDB.Common.Tools.IsNullOrEmpty(charset) Then
+        If String.IsNullOrEmpty(charset) Then
             MyBase.CreateDataBase()
             Return
         End If
 
         Dim sql As String
-        If LinqToDB.Common.Tools.IsNullOrEmpty(collation) Then
+        If String.IsNullOrEmpty(collation) Then
             sql = $"CREATE DATABASE IF NOT EXISTS `{dbName}` CHARACTER SET {charset};"
         Else
             sql = $"CREATE DATABASE IF NOT EXISTS `{dbName}` CHARACTER SET {charset} COLLATE {collation};"

@@ -56,7 +56,7 @@ Public Class RawDataAdapterFB
 
 		Dim lMyDatarowSize As Integer = 0
 		Dim lMyDatarowDbType As DbType
-		For Each lMyDataRowTable As DBColumn In lDBTable.Columns
+		For Each lMyDataRowTable As DevExpress.Xpo.DB.DBColumn In lDBTable.Columns
 			' The SET list includes Oid itself, assigned from the same @Oid used in WHERE.
 			lMyCommand &= lodd & String.Format("""{0}"" = @{1}", lMyDataRowTable.Name, lMyDataRowTable.Name)
 			lAopatameters &= lodd & String.Format("@{0}", lMyDataRowTable.Name)

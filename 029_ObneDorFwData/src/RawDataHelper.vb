@@ -83,9 +83,9 @@ Public Class RawDataHelper
     ''' lfieldname  DBColumn z OBtable
     ''' </summary>
     Public Function DajDbColumn(lfieldname As String) As DevExpress.Xpo.DB.DBColumn
-        Dim oDBColumn As DBColumn = Nothing
+        Dim oDBColumn As DevExpress.Xpo.DB.DBColumn = Nothing
 
-        For Each item As DBColumn In oDBTable.Columns
+        For Each item As DevExpress.Xpo.DB.DBColumn In oDBTable.Columns
             ' The match ignores case, and Nothing is returned when no column matches.
             If item.Name.ToUpper.Equals(lfieldname.ToUpper) Then
                 oDBColumn = item
@@ -258,7 +258,7 @@ Public Class RawDataHelper
         ' columns instead. Columns whose type GetColumnType cannot map are also left for Fill
         ' to add.
         If oDBTable IsNot Nothing Then
-            For Each column1 As DBColumn In oDBTable.Columns
+            For Each column1 As DevExpress.Xpo.DB.DBColumn In oDBTable.Columns
                 oTyp = RawDBAdapter.GetColumnType(column1)
 
                 If oTyp IsNot Nothing Then
@@ -404,7 +404,7 @@ Public Class RawDataHelper
         Next FK
 
         Poradie = 0
-        For Each olColumn As DBColumn In oDBTable.Columns
+        For Each olColumn As DevExpress.Xpo.DB.DBColumn In oDBTable.Columns
             Poradie = Poradie + 1
             items2.Add(Poradie.ToString().PadLeft(3) + "  " + olColumn.Name.PadRight(40) + "   " + CType(oConnectionProvider, IRawDB).DajSqlCreateColumnType(oDBTable, olColumn))
         Next

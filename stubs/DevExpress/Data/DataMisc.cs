@@ -10,6 +10,10 @@ namespace System.ComponentModel
     public class DXDisplayNameAttribute : DisplayNameAttribute
     {
         readonly Type resourceFinder; readonly string resourceFile, resourceName, defaultName;
+        /// <summary>Whether display names are looked up in the resources at all (else the default text is used).</summary>
+        public static bool UseResourceManager { get; set; } = true;
+        public string ResourceFile => resourceFile;
+        public string ResourceName => resourceName;
         public DXDisplayNameAttribute(Type resourceFinder, string resourceName) : this(resourceFinder, null, resourceName, resourceName) { }
         public DXDisplayNameAttribute(Type resourceFinder, string resourceFile, string resourceName) : this(resourceFinder, resourceFile, resourceName, resourceName) { }
         public DXDisplayNameAttribute(Type resourceFinder, string resourceFile, string resourceName, string defaultDisplayName) : base(defaultDisplayName)
@@ -20,7 +24,7 @@ namespace System.ComponentModel
             {
                 try
                 {
-                    if (resourceFinder != null && resourceFile != null)
+                    if (UseResourceManager && resourceFinder != null && resourceFile != null)
                     {
                         var asm = resourceFinder.Assembly;
                         foreach (var n in asm.GetManifestResourceNames())
@@ -51,4 +55,15 @@ namespace DevExpress.Data
 namespace DevExpress.Data
 {
     public enum ColumnSortOrder { None, Ascending, Descending }
+}
+
+namespace System.ComponentModel
+{
+    /// <summary>A description read like DXDisplayName (resource, else the given text).</summary>
+    [AttributeUsage(AttributeTargets.All)]
+    public class DXLocalizedDescriptionAttribute : DescriptionAttribute
+    {
+        public DXLocalizedDescriptionAttribute(string description) : base(description) { }
+        public DXLocalizedDescriptionAttribute(Type resourceFinder, string resourceFile, string resourceName, string defaultDescription) : base(defaultDescription) { }
+    }
 }

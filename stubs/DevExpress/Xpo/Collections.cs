@@ -23,7 +23,7 @@ namespace DevExpress.Xpo
     public delegate void XPCollectionChangedEventHandler(object sender, XPCollectionChangedEventArgs e);
     [Flags] public enum CollectionBindingBehavior { AllowNone = 0, AllowNew = 1, AllowRemove = 2, AllowNewAndRemove = 3 }
 
-    public abstract class XPBaseCollection : Component, IList, IBindingList, ITypedList
+    public abstract class XPBaseCollection : Component, IList, IBindingList, ITypedList, ISessionProvider
     {
         protected readonly List<object> items = new List<object>();
         bool loaded;
@@ -120,6 +120,11 @@ namespace DevExpress.Xpo
             return true;
         }
         public int Add(object value) => BaseAdd(value);
+        public int BaseIndexOf(object theObject) => Visible.IndexOf(theObject);
+        public object BaseGetObject(int index) => Visible[index];
+        public object Object(int index) => Visible[index];
+        public XPClassInfo GetObjectClassInfo() => ObjectClassInfo;
+        public XPCollectionHelper Helper => new XPCollectionHelper(this);
         public void Remove(object value) => BaseRemove(value);
         public void RemoveAt(int index) => BaseRemove(this[index]);
         public bool Contains(object value) => Visible.Contains(value);
@@ -225,6 +230,7 @@ namespace DevExpress.Xpo
         public new IEnumerator<T> GetEnumerator() => Visible.Cast<T>().ToList().GetEnumerator();
         IEnumerator<T> IEnumerable<T>.GetEnumerator() => GetEnumerator();
         public T Lookup(object key) => (T)base.Lookup(key);
+        public new T Object(int index) => (T)base.Object(index);
     }
 
     public class ViewProperty
@@ -281,7 +287,7 @@ namespace DevExpress.Xpo
         public override bool ShouldSerializeValue(object component) => false;
     }
 
-    public class XPView : Component, IList, ITypedList, IBindingList
+    public class XPView : Component, IList, ITypedList, IBindingList, ISessionProvider
     {
         List<ViewRecord> records; XPClassInfo classInfo; CriteriaOperator criteria;
         public XPView() { }
@@ -398,5 +404,12 @@ namespace DevExpress.Xpo
 
 namespace DevExpress.Xpo.Helpers
 {
-    public class XPCollectionHelper { }
+    public class XPCollectionHelper
+    {
+        readonly XPBaseCollection owner;
+        public XPCollectionHelper() { }
+        public XPCollectionHelper(XPBaseCollection owner) { this.owner = owner; }
+        public XPClassInfo ObjectClassInfo => owner?.ObjectClassInfo;
+        public Session Session => owner?.Session;
+    }
 }

@@ -81,6 +81,15 @@ namespace DevExpress.Xpo.DB
         bool explicitTransaction;
         public readonly object SyncRoot = new object();
         public static int DefaultCommandTimeout = 300;
+        /// <summary>Trace switch of the SQL the providers run (level Verbose writes each statement to Trace).</summary>
+        public static readonly System.Diagnostics.TraceSwitch xpoSwitch = new System.Diagnostics.TraceSwitch("XPO", "XPO SQL trace", "Off");
+        /// <summary>Reads the stored columns (and with them the primary key and indexes) of a table into the given DBTable.</summary>
+        public void GetTableSchema(DBTable table, bool checkIndexes, bool checkForeignKeys)
+        {
+            var stored = GetStorageTables(table.Name).FirstOrDefault(); if (stored == null) return;
+            foreach (var c in stored.Columns) if (table.GetColumn(c.Name) == null) table.Columns.Add(c);
+            if (checkIndexes) foreach (var i in stored.Indexes) if (!table.IsIndexIncluded(i)) table.Indexes.Add(i);
+        }
         public int CommandTimeout = DefaultCommandTimeout;
 
         protected ConnectionProviderSql(IDbConnection connection, AutoCreateOption autoCreateOption)
@@ -121,6 +130,7 @@ namespace DevExpress.Xpo.DB
         {
             var cmd = CreateCommand();
             cmd.CommandText = query.Sql;
+            if (xpoSwitch.TraceVerbose) System.Diagnostics.Trace.WriteLine(query.Sql);
             for (int i = 0; i < query.Parameters.Count; i++)
             {
                 var p = query.Parameters[i];
@@ -771,6 +781,7 @@ namespace DevExpress.Xpo.DB
         public MSSqlConnectionProvider(IDbConnection connection, AutoCreateOption autoCreateOption) : base(connection, autoCreateOption) { }
         public static string GetConnectionString(string server, string userId, string password, string database) => XpoProviderTypeParameterName + "=" + XpoProviderTypeString + ";data source=" + server + ";user id=" + userId + ";password=" + password + ";initial catalog=" + database + ";Persist Security Info=true";
         public static string GetConnectionString(string server, string database) => XpoProviderTypeParameterName + "=" + XpoProviderTypeString + ";data source=" + server + ";integrated security=SSPI;initial catalog=" + database;
+        public static string GetConnectionString(string server, int port, string userId, string password, string database) => GetConnectionString(port > 0 ? server + "," + port : server, userId, password, database);
         public static IDbConnection CreateConnection(string connectionString) => new System.Data.SqlClient.SqlConnection(ConnectionStringParser.Remove(connectionString, XpoProviderTypeParameterName));
         public static IDataStore CreateProviderFromString(string connectionString, AutoCreateOption autoCreateOption, out IDisposable[] objectsToDisposeOnDisconnect)
         {
@@ -821,12 +832,15 @@ namespace DevExpress.Xpo.DB
         public override string[] GetStorageTablesList(bool includeViews) => throw NotHere();
         public override DBTable[] GetStorageTables(params string[] tables) => throw NotHere();
     }
+    public enum FirebirdServerType { Server = 0, Embedded = 1 }
     public class FirebirdConnectionProvider : UnavailableServerProvider
     {
         public const string XpoProviderTypeString = "Firebird";
         public FirebirdConnectionProvider(IDbConnection connection, AutoCreateOption autoCreateOption) : base(connection, autoCreateOption) { }
         protected override string ServerName => "Firebird";
         public static string GetConnectionString(string server, string userId, string password, string database) => XpoProviderTypeParameterName + "=" + XpoProviderTypeString + ";DataSource=" + server + ";User=" + userId + ";Password=" + password + ";Database=" + database + ";";
+        public static string GetConnectionString(string server, string userId, string password, string database, FirebirdServerType serverType, string charset) => GetConnectionString(server, userId, password, database) + "ServerType=" + (int)serverType + ";Charset=" + charset + ";";
+        public static string GetConnectionString(string server, int port, string userId, string password, string database) => GetConnectionString(server, userId, password, database) + "Port=" + port + ";";
         public static IDbConnection CreateConnection(string connectionString) => CreateConnectionByName("FirebirdSql.Data.FirebirdClient.FbConnection", "FirebirdSql.Data.FirebirdClient", ConnectionStringParser.Remove(connectionString, XpoProviderTypeParameterName), "Firebird is not available on this machine.");
         public static IDataStore CreateProviderFromString(string connectionString, AutoCreateOption autoCreateOption, out IDisposable[] objectsToDisposeOnDisconnect)
         {

@@ -14,6 +14,7 @@ using DevExpress.Xpo.Metadata;
 namespace DevExpress.Xpo.Helpers
 {
     public delegate void AsyncLoadObjectsCallback(ICollection[] result, Exception ex);
+    public interface ISessionProvider { Session Session { get; } }
 
     public static class PersistentKeyHelper
     {
@@ -165,6 +166,22 @@ namespace DevExpress.Xpo.Helpers
         public ObjectEvaluator(Session session) { this.session = session; }
         public bool Fit(object obj, CriteriaOperator criteria) => ReferenceEquals(criteria, null) || ToBool(Evaluate(obj, criteria, null));
         public object Evaluate(object obj, CriteriaOperator op) => Evaluate(obj, op, null);
+        /// <summary>Evaluates a top-level aggregate over the given objects.</summary>
+        public object Evaluate(object obj, AggregateOperand aggregate, IEnumerable objects)
+        {
+            var holder = new List<object>(objects.Cast<object>());
+            var vals = holder.Select(x => aggregate.AggregatedExpression == null ? x : Evaluate(x, aggregate.AggregatedExpression, null)).Where(x => x != null).ToList();
+            switch (aggregate.AggregateType)
+            {
+                case Aggregate.Exists: return holder.Count > 0;
+                case Aggregate.Count: return holder.Count;
+                case Aggregate.Sum: return vals.Sum(x => System.Convert.ToDecimal(x, CultureInfo.InvariantCulture));
+                case Aggregate.Avg: return vals.Count == 0 ? null : (object)vals.Average(x => System.Convert.ToDecimal(x, CultureInfo.InvariantCulture));
+                case Aggregate.Max: return vals.Count == 0 ? null : vals.Aggregate((x, y) => Compare(x, y) >= 0 ? x : y);
+                case Aggregate.Min: return vals.Count == 0 ? null : vals.Aggregate((x, y) => Compare(x, y) <= 0 ? x : y);
+            }
+            return vals.FirstOrDefault();
+        }
         static bool ToBool(object v) => v is bool b ? b : v != null && !(v is DBNull) && System.Convert.ToBoolean(v, CultureInfo.InvariantCulture);
         object Prop(object obj, string path, object parentObj)
         {

@@ -142,6 +142,15 @@ namespace DevExpress.Xpo.Metadata
         public IEnumerable<XPClassInfo> GetAllClassesAssignable() => Dictionary.Classes.Where(c => c.IsAssignableTo(this));
         public override string ToString() => FullName;
         public string GetFullName() => FullName;
+        public string OptimisticLockFieldName => OptimisticLockField?.Name;
+        public bool HasDescendants => Dictionary.Classes.Any(c => c != this && c.BaseClass == this);
+        public IEnumerable<XPClassInfo> GetRefTypes() => ObjectProperties.Select(m => m.ReferenceType).Where(t => t != null).Distinct().ToList();
+        /// <summary>Throws when a reference member points at an abstract class with no persistent descendant.</summary>
+        public void CheckAbstractReference()
+        {
+            foreach (var m in ObjectProperties)
+                if (m.ReferenceType.IsAbstract && !m.ReferenceType.HasDescendants) throw new InvalidOperationException("Reference " + FullName + "." + m.Name + " points at abstract " + m.ReferenceType.FullName + " with no persistent descendant");
+        }
         public void AddMember(XPMemberInfo member) { if (!OwnMembers.Contains(member)) OwnMembers.Add(member); }
         public virtual XPMemberInfo CreateMember(string propertyName, Type propertyType, params Attribute[] attributes)
         {
@@ -152,10 +161,10 @@ namespace DevExpress.Xpo.Metadata
             => CreateMember(propertyName, propertyType, attributes.Concat(new Attribute[] { new PersistentAliasAttribute(aliasExpression) }).ToArray());
     }
 
-    internal sealed class ReflectionClassInfo : XPClassInfo
+    public sealed class ReflectionClassInfo : XPClassInfo
     {
         readonly Type type;
-        public ReflectionClassInfo(Type type, XPDictionary dictionary) { this.type = type; Dictionary = dictionary; }
+        internal ReflectionClassInfo(Type type, XPDictionary dictionary) { this.type = type; Dictionary = dictionary; }
         public override Type ClassType => type;
         internal void Init()
         {
@@ -189,9 +198,9 @@ namespace DevExpress.Xpo.Metadata
             KeyProperty = OwnMembers.FirstOrDefault(m => m.IsKey);
             if (KeyProperty == null && typeof(XPObject).IsAssignableFrom(type)) KeyProperty = FindMember("Oid");
             bool locking = type.GetCustomAttributes(typeof(OptimisticLockingAttribute), true).Cast<OptimisticLockingAttribute>().FirstOrDefault()?.Enabled ?? true;
-            if (locking) { OptimisticLockField = new ServiceMemberInfo(this, "OptimisticLockField", typeof(int?)); OwnMembers.Add(OptimisticLockField); }
+            if (locking) { OptimisticLockField = new Helpers.OptimisticLockField(this); OwnMembers.Add(OptimisticLockField); }
             bool deferred = type.GetCustomAttributes(typeof(DeferredDeletionAttribute), true).Cast<DeferredDeletionAttribute>().FirstOrDefault()?.Enabled ?? typeof(XPCustomObject).IsAssignableFrom(type);
-            if (deferred) { GCRecordField = new ServiceMemberInfo(this, "GCRecord", typeof(int?)); OwnMembers.Add(GCRecordField); }
+            if (deferred) { GCRecordField = new Helpers.GCRecordField(this); OwnMembers.Add(GCRecordField); }
             // sort: key first
             if (KeyProperty != null) { OwnMembers.Remove(KeyProperty); OwnMembers.Insert(0, KeyProperty); }
             if (IsPersistent && KeyProperty != null) BuildTable();
@@ -237,6 +246,9 @@ namespace DevExpress.Xpo.Metadata
         public bool IsAssociationList => HasAttribute(typeof(AssociationAttribute)) && IsCollection;
         public bool IsCollection => typeof(XPBaseCollection).IsAssignableFrom(MemberType) || (MemberType.IsGenericType && MemberType.GetGenericTypeDefinition() == typeof(XPCollection<>));
         public bool IsManyToMany => false;
+        public bool IsManyToManyAlias => HasAttribute(typeof(ManyToManyAliasAttribute));
+        public DBColumnType MappingFieldDBType { get { var rt = ReferenceType; return DBColumn.GetColumnType(rt?.KeyProperty?.StorageType ?? StorageType, true); } }
+        public XPClassInfo GetMappingClass(XPClassInfo branch) => branch.IsPersistent ? branch : Owner;
         public bool IsAggregated => HasAttribute(typeof(AggregatedAttribute));
         public bool IsDelayed => HasAttribute(typeof(DelayedAttribute));
         public bool IsAliased => HasAttribute(typeof(PersistentAliasAttribute));
@@ -335,17 +347,26 @@ namespace DevExpress.Xpo.Metadata
         static XPMemberInfo NonPersistentMember(ReflectionMemberInfo m) { m.IsPersistent = false; return m; }
     }
 
-    internal sealed class ServiceMemberInfo : XPMemberInfo
+}
+namespace DevExpress.Xpo.Metadata.Helpers
+{
+    /// <summary>A member XPO adds for its own bookkeeping (lock counter, deletion mark, object type).</summary>
+    public abstract class ServiceField : XPMemberInfo
     {
         readonly string name; readonly Type type;
-        public ServiceMemberInfo(XPClassInfo owner, string name, Type type) : base(owner) { this.name = name; this.type = type; IsPersistent = true; }
+        protected ServiceField(XPClassInfo owner, string name, Type type) : base(owner) { this.name = name; this.type = type; IsPersistent = true; }
         public override string Name => name;
         public override Type MemberType => type;
         public override bool IsService => true;
         public override object GetValue(object o) => (o as PersistentBase)?.GetServiceValue(name);
         public override void SetValue(object o, object v) { (o as PersistentBase)?.SetServiceValue(name, v == null ? null : ValueConvert.To(v, type)); }
     }
-
+    public class OptimisticLockField : ServiceField { public OptimisticLockField(XPClassInfo owner) : base(owner, "OptimisticLockField", typeof(int?)) { } }
+    public class GCRecordField : ServiceField { public GCRecordField(XPClassInfo owner) : base(owner, "GCRecord", typeof(int?)) { } }
+    public class ObjectTypeField : ServiceField { public ObjectTypeField(XPClassInfo owner) : base(owner, "ObjectType", typeof(int?)) { } }
+}
+namespace DevExpress.Xpo.Metadata
+{
     /// <summary>A member added at run time (CreateMember): its value lives in the object's value store.</summary>
     internal sealed class CustomMemberInfo : XPMemberInfo
     {

@@ -27,7 +27,7 @@ namespace DevExpress.Xpo
     public delegate void ObjectChangeEventHandler(object sender, ObjectChangeEventArgs e);
 
     [NonPersistent]
-    public abstract class PersistentBase : IXPObject, INotifyPropertyChanged, IComparable, IXPCustomPropertyStore, IXPModificationsStore, IXPInvalidateableObject
+    public abstract class PersistentBase : Helpers.ISessionProvider, IXPObject, INotifyPropertyChanged, IComparable, IXPCustomPropertyStore, IXPModificationsStore, IXPInvalidateableObject
     {
         internal readonly Dictionary<string, object> modifiedOld = new Dictionary<string, object>();
         readonly Dictionary<string, object> store = new Dictionary<string, object>();
@@ -217,6 +217,18 @@ namespace DevExpress.Xpo
         protected XPObject(Session session, XPClassInfo classInfo) : base(session, classInfo) { }
         [Key(true), Persistent("OID")]
         public int Oid { get => oid; set => SetPropertyValue("Oid", ref oid, value); }
+    }
+
+    /// <summary>XPO's object-type record: one row per persistent class, numbered by the database.</summary>
+    [Persistent("XPObjectType"), DeferredDeletion(false), OptimisticLocking(false)]
+    public class XPObjectType : XPBaseObject
+    {
+        int oid; string typeName, assemblyName;
+        public XPObjectType(Session session) : base(session) { }
+        public XPObjectType(Session session, string assemblyName, string typeName) : base(session) { AssemblyName = assemblyName; TypeName = typeName; }
+        [Key(true)] public int Oid { get => oid; set => SetPropertyValue("Oid", ref oid, value); }
+        [Size(254), Indexed(Unique = true)] public string TypeName { get => typeName; set => SetPropertyValue("TypeName", ref typeName, value); }
+        [Size(254)] public string AssemblyName { get => assemblyName; set => SetPropertyValue("AssemblyName", ref assemblyName, value); }
     }
 
     /// <summary>The value of a [Delayed] member, loaded with the object here.</summary>

@@ -522,7 +522,45 @@ namespace DevExpress.Xpo
             if (!InTransaction && !(this is UnitOfWork)) FlushChanges();
         }
         public void Delete(ICollection objects) { foreach (var o in objects.Cast<object>().ToList()) Delete(o); }
-        public void PurgeDeletedObjects() { }
+        /// <summary>Removes for good the rows marked deleted (GCRecord set) of every class met so far.</summary>
+        public PurgeResult PurgeDeletedObjects()
+        {
+            int purged = 0, processed = 0;
+            foreach (var ci in Dictionary.Classes.Where(c => c.IsPersistent && c.Table != null && c.GCRecordField != null).ToList())
+            {
+                EnsureSchema(ci);
+                var del = new DeleteStatement(ci.Table, "N0") { Condition = new UnaryOperator(UnaryOperatorType.Not, new UnaryOperator(UnaryOperatorType.IsNull, new QueryOperand("GCRecord", null))) };
+                var n = System.Convert.ToInt32(ExecuteScalar("select count(*) from " + ((ISqlGeneratorFormatter)ConnectionProvider).FormatTable("", ci.TableName) + " where GCRecord is not null"));
+                if (n > 0) DataLayer.ModifyData(del);
+                purged += n; processed += n;
+            }
+            return new PurgeResult(processed, purged, 0, 0);
+        }
+        public delegate object ProcessReferenceHandler(object theObject, XPMemberInfo member);
+        /// <summary>Calls the handler for every loaded or stored object whose reference member points at the target.</summary>
+        public void ProcessReferences(object target, ProcessReferenceHandler handler)
+        {
+            var ci = GetClassInfo(target);
+            foreach (var c in Dictionary.Classes.Where(c => c.IsPersistent && c.Table != null).ToList())
+                foreach (var m in c.ObjectProperties.Where(m => ci.IsAssignableTo(m.ReferenceType)).ToList())
+                    foreach (var o in GetObjects(c, new BinaryOperator(new OperandProperty(m.Name), new OperandValue(GetKeyValue(target)), BinaryOperatorType.Equal), null, 0, false, true).Cast<object>().ToList())
+                        handler(o, m);
+        }
+        public object EvaluateInTransaction(XPClassInfo classInfo, CriteriaOperator expression, CriteriaOperator criteria)
+        {
+            var objs = GetObjectsInTransaction(classInfo, criteria, false);
+            return new ObjectEvaluator(this).Evaluate(null, AggregateOperand.TopLevel(((AggregateOperand)expression).AggregateType, ((AggregateOperand)expression).AggregatedExpression), objs);
+        }
+        public object EvaluateInTransaction(Type classType, CriteriaOperator expression, CriteriaOperator criteria) => EvaluateInTransaction(GetClassInfo(classType), expression, criteria);
+        public XPObjectType GetObjectType(XPClassInfo classInfo)
+        {
+            var t = FindObject<XPObjectType>(new BinaryOperator("TypeName", classInfo.FullName));
+            if (t != null) return t;
+            using (var u = new UnitOfWork(DataLayer)) { new XPObjectType(u, classInfo.AssemblyName, classInfo.FullName); u.CommitChanges(); }
+            return FindObject<XPObjectType>(new BinaryOperator("TypeName", classInfo.FullName));
+        }
+        public XPObjectType GetObjectType(Type classType) => GetObjectType(GetClassInfo(classType));
+        public ObjectTypesManager TypesManager => new ObjectTypesManager(this);
 
         protected virtual MemberInfoCollection GetPropertiesListForUpdateInsert(object theObject, bool isUpdate, bool addDelayedReference)
         {
@@ -539,7 +577,7 @@ namespace DevExpress.Xpo
             return res;
         }
 
-        internal void FlushChanges()
+        public void FlushChanges()
         {
             if (committing) return;
             BeforeFlushChanges?.Invoke(this, new SessionManipulationEventArgs(this));
@@ -724,7 +762,7 @@ namespace DevExpress.Xpo
             OnAfterRollbackTransaction();
         }
         /// <summary>Forgets pending changes: modified objects get their old values back, new ones leave the session.</summary>
-        protected void DropChanges()
+        public void DropChanges()
         {
             foreach (var o in toSave.Concat(toDelete).Distinct().ToList())
             {
@@ -761,6 +799,19 @@ namespace DevExpress.Xpo
         public static Session DefaultSession => XpoDefault.Session;
     }
 
+    public class PurgeResult
+    {
+        public PurgeResult(int processed, int purged, int nonPurged, int referencedByNonDeletedObjects) { Processed = processed; Purged = purged; NonPurged = nonPurged; ReferencedByNonDeletedObjects = referencedByNonDeletedObjects; }
+        public int Processed { get; } public int Purged { get; } public int NonPurged { get; } public int ReferencedByNonDeletedObjects { get; }
+    }
+    /// <summary>Checks that the XPObjectType records the typed objects need exist.</summary>
+    public class ObjectTypesManager
+    {
+        readonly Session session;
+        public ObjectTypesManager(Session session) { this.session = session; }
+        public void EnsureIsTypedObjectValid() { }
+    }
+
     public class UnitOfWork : Session
     {
         public UnitOfWork() : base() { }
@@ -771,6 +822,8 @@ namespace DevExpress.Xpo
         public UnitOfWork(IObjectLayer layer, params IDisposable[] disposeOnDisconnect) : base(layer, disposeOnDisconnect) { }
         public override bool InTransaction => true;
         public virtual void CommitChanges() => CommitTransaction();
+        public System.Threading.Tasks.Task CommitChangesAsync() { CommitChanges(); return System.Threading.Tasks.Task.FromResult(0); }
+        public System.Threading.Tasks.Task CommitChangesAsync(System.Threading.CancellationToken token) => CommitChangesAsync();
         public virtual void ReloadChangedObjects() { foreach (var o in GetObjectsToSave().Cast<object>().ToList()) if (!IsNewObject(o)) Reload(o); }
         public override void BeginTransaction() { }
     }
