@@ -2584,7 +2584,7 @@ Public MustInherit Class XPObjectObneDor
         ' An email event without addresses isn't recorded. Otherwise the entry is committed at
         ' once in its own unit of work, apart from this object's save. Tabulka holds the full type
         ' name here, while the audit log stores the short name.
-        If LinqToDB.Common.Tools.IsNullOrEmpty(pEmaily) AndAlso lUdalostiDokladu = eUdalostZaznamu.Email Then Exit Sub
+        If String.IsNullOrEmpty(pEmaily) AndAlso lUdalostiDokladu = eUdalostZaznamu.Email Then Exit Sub
         Using lUow As UnitOfWorkSun = New UnitOfWorkSun(lAplikaciaData)
             Dim lnew = New tUdalostZaznam(lUow)
             lnew.Datum = Now

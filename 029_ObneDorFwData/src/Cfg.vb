@@ -1,0 +1,27 @@
+''' <summary>
+''' The application configuration file (Aplikacia.cfg in the program directory), read at start by
+''' AplikaciaData: the language to switch to, where the data environments live and the timeouts.
+''' Stored through the INI base (XML file of the public properties).
+''' </summary>
+Public Class Cfg
+    Inherits IniBase
+    Implements IDisposable
+
+    ''' <summary>Language to switch to at start; XX keeps the one in effect.</summary>
+    Public Property AutoLangE As eJazyk = eJazyk.XX
+    Public Property OperationLang As Integer = 0
+    ''' <summary>Directory of the data environments; empty means the program directory.</summary>
+    Public Property CestaDatoveProstredia As String = String.Empty
+    Public Property TimeoutNasobok As Integer = 0
+    Public Property TimeOut As Integer = 0
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+    End Sub
+End Class
+
+''' <summary>
+''' Language of the user interface; XX stands for "keep the current one".
+''' </summary>
+Public Enum eJazyk
+    XX = 0
+End Enum
