@@ -41,4 +41,16 @@ Public Enum eAplikaciaTyp
     Main = 1012
     Ecosun_Fw = 1013
     Core = 1014
+    Aplikacia = 1015
+    [Default] = 1016
+    desktop = 1017
+    ESHOP = 1018
+    Fenrevel = 1019
+    Fn = 1020
+    Nadpisy = 1021
+    NeurcenyModResSelneRixAdvanceDefault = 1022
+    PlotySkala = 1023
+    Sbk = 1024
+    Ucto = 1025
+    Web = 1026
 End Enum

@@ -11,4 +11,7 @@ Public Enum eTypJazyka
     CZ
     RU
     DE
+    ' Names part 029 (ObneDor.Fw.Data) uses.
+    Slovensky = SK
+    Ostatny = 6
 End Enum

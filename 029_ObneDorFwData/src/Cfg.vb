@@ -8,7 +8,7 @@ Public Class Cfg
     Implements IDisposable
 
     ''' <summary>Language to switch to at start; XX keeps the one in effect.</summary>
-    Public Property AutoLangE As eJazyk = eJazyk.XX
+    Public Property AutoLangE As eTypJazyka = eTypJazyka.XX
     Public Property OperationLang As Integer = 0
     ''' <summary>Directory of the data environments; empty means the program directory.</summary>
     Public Property CestaDatoveProstredia As String = String.Empty
@@ -19,9 +19,3 @@ Public Class Cfg
     End Sub
 End Class
 
-''' <summary>
-''' Language of the user interface; XX stands for "keep the current one".
-''' </summary>
-Public Enum eJazyk
-    XX = 0
-End Enum

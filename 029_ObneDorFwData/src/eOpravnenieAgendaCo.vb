@@ -8,4 +8,7 @@ Public Enum eOpravnenieAgendaCo
     Zápis = 1
     <DescriptionEN("Delete")>
     Výmaz = 2
+    ' Names without diacritics that some callers use.
+    zapis = Zápis
+    zmazanie = Výmaz
 End Enum
