@@ -5,4 +5,6 @@ Public Enum eInicializaciaRoka
     Zakázaná
     Vyžadovaná
     Povolená
+    ' Name part 029 (ObneDor.Fw.Data) uses: no initialization of the year.
+    Ziadna = 3
 End Enum

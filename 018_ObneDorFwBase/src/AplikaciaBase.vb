@@ -1,0 +1,74 @@
+Imports System.Globalization
+
+''' <summary>
+''' Settings the whole application shares, whichever data object is current: the application type
+''' and the language of its texts.
+''' </summary>
+Public Class SpolocneAppBase
+    Public Shared Property Typ As eAplikaciaTyp
+    Public Shared Property SkratkaJazyka As eTypJazyka = eTypJazyka.SK
+End Class
+
+''' <summary>
+''' Base of the application's data object: the paths (Cesty), the years of the data environment
+''' (ROTDict), the year/period/application it works in (ROT) and the look settings every window reads.
+''' The last one created without the "bez" flag is the current one (AplikaciaBase.AplikaciaData).
+''' </summary>
+Public Class AplikaciaBase
+    Implements IDisposable
+
+    ''' <summary>Focus colour of editors when the user has chosen none.</summary>
+    Public Shared ReadOnly ColorDefFocus As Drawing.Color = Drawing.Color.FromArgb(255, 255, 192)
+    Public Shared Property PouzitFarbuAktivnyPrvok As Boolean = True
+    Public Shared Property FarbaFocusedControl As Drawing.Color = ColorDefFocus
+    Public Shared Property ZobrazitKalkulacku As Boolean
+    Public Shared Property StaryAutoFilterRow As Boolean
+    ''' <summary>The application data object in use.</summary>
+    Public Shared Property AplikaciaData As AplikaciaBase
+
+    Public Property Cesty As Cesty
+    Public Property ROTDict As ROTDict
+    Public Property ROT As AppRokObdobieTyp
+    Private ReadOnly _spolocneAppBase As New SpolocneAppBase()
+    Public ReadOnly Property SpolocneAppBase As SpolocneAppBase
+        Get
+            Return _spolocneAppBase
+        End Get
+    End Property
+
+    Public Sub New()
+        Me.New(False)
+    End Sub
+
+    ''' <summary>With pBez set the object is a helper and does not become the current application data.</summary>
+    Public Sub New(pBez As Boolean)
+        Cesty = New Cesty(Me)
+        ROTDict = New ROTDict()
+        If Not pBez Then AplikaciaData = Me
+    End Sub
+
+    ''' <summary>The culture of a language of the texts (pVerzia 1: with the country, e.g. sk-SK; else the neutral one).</summary>
+    Public Shared Function GetSunCulture(pJazyk As eTypJazyka, pVerzia As Integer) As CultureInfo
+        Dim nazov As String
+        Select Case pJazyk
+            Case eTypJazyka.EN : nazov = If(pVerzia = 1, "en-US", "en")
+            Case eTypJazyka.CZ : nazov = If(pVerzia = 1, "cs-CZ", "cs")
+            Case eTypJazyka.RU : nazov = If(pVerzia = 1, "ru-RU", "ru")
+            Case eTypJazyka.DE : nazov = If(pVerzia = 1, "de-DE", "de")
+            Case Else : nazov = If(pVerzia = 1, "sk-SK", "sk")
+        End Select
+        Return CultureInfo.GetCultureInfo(nazov)
+    End Function
+
+    Public Overridable Sub Dispose(disposing As Boolean)
+        If disposing Then
+            ROTDict?.Dispose()
+            If AplikaciaData Is Me Then AplikaciaData = Nothing
+        End If
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dispose(True)
+        GC.SuppressFinalize(Me)
+    End Sub
+End Class
