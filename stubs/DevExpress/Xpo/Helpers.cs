@@ -21,13 +21,13 @@ namespace DevExpress.Xpo.Helpers
         public static object TryGetKey(object v) => v is PersistentBase pb && pb.Session != null ? pb.Session.GetKeyValue(pb) : (v is PersistentBase pb2 ? pb2.ClassInfo.KeyProperty?.GetValue(pb2) : null);
     }
 
-    internal sealed class CriteriaToStatement
+    public sealed class CriteriaToStatement
     {
         readonly Session session; readonly XPClassInfo root; readonly string alias; readonly CriteriaToStatement parent;
         readonly Dictionary<string, Tuple<XPClassInfo, string>> joins = new Dictionary<string, Tuple<XPClassInfo, string>>();
         readonly List<JoinNode> nodes = new List<JoinNode>();
         static int aliasSeed;
-        public CriteriaToStatement(Session session, XPClassInfo root, string alias, CriteriaToStatement parent) { this.session = session; this.root = root; this.alias = alias; this.parent = parent; }
+        internal CriteriaToStatement(Session session, XPClassInfo root, string alias, CriteriaToStatement parent) { this.session = session; this.root = root; this.alias = alias; this.parent = parent; }
 
         public CriteriaOperator Root(CriteriaOperator criteria, bool selectDeleted)
         {
@@ -36,6 +36,7 @@ namespace DevExpress.Xpo.Helpers
             return c;
         }
         public void Attach(JoinNode node) { node.SubNodes.AddRange(nodes); }
+        public bool HasJoins => nodes.Count > 0;
         string NewAlias() => "N" + System.Threading.Interlocked.Increment(ref aliasSeed) % 100000;
 
         public Type ResultType(CriteriaOperator op)

@@ -185,13 +185,13 @@ namespace DevExpress.Xpo.Metadata
                 foreach (var p in t.GetProperties(f))
                 {
                     if (p.GetIndexParameters().Length > 0 || seen.Contains(p.Name)) continue;
-                    var m = ReflectionMemberInfo.TryCreate(this, p); if (m == null) continue;
+                    var m = ReflectionPropertyInfo.TryCreate(this, p); if (m == null) continue;
                     seen.Add(p.Name); OwnMembers.Add(m);
                 }
                 foreach (var fi in t.GetFields(f))
                 {
                     if (seen.Contains(fi.Name) || fi.IsInitOnly || fi.Name.Contains("<") || typeof(Delegate).IsAssignableFrom(fi.FieldType)) continue;
-                    var m = ReflectionMemberInfo.TryCreate(this, fi); if (m == null) continue;
+                    var m = ReflectionPropertyInfo.TryCreate(this, fi); if (m == null) continue;
                     seen.Add(fi.Name); OwnMembers.Add(m);
                 }
             }
@@ -312,10 +312,10 @@ namespace DevExpress.Xpo.Metadata
         }
     }
 
-    internal sealed class ReflectionMemberInfo : XPMemberInfo
+    public sealed class ReflectionPropertyInfo : XPMemberInfo
     {
         readonly PropertyInfo prop; readonly FieldInfo fld;
-        ReflectionMemberInfo(XPClassInfo owner, PropertyInfo p, FieldInfo f) : base(owner) { prop = p; fld = f; }
+        ReflectionPropertyInfo(XPClassInfo owner, PropertyInfo p, FieldInfo f) : base(owner) { prop = p; fld = f; }
         public override string Name => prop?.Name ?? fld.Name;
         public override Type MemberType => prop?.PropertyType ?? fld.FieldType;
         public override bool IsReadOnly => prop != null ? !prop.CanWrite : fld.IsInitOnly;
@@ -330,7 +330,7 @@ namespace DevExpress.Xpo.Metadata
         {
             var p = mi as PropertyInfo; var f = mi as FieldInfo;
             if (XPClassInfo.IsFrameworkBase(mi.DeclaringType) && !(mi.DeclaringType == typeof(XPObject) && mi.Name == "Oid")) return null;
-            var m = new ReflectionMemberInfo(owner, p, f);
+            var m = new ReflectionPropertyInfo(owner, p, f);
             foreach (Attribute a in mi.GetCustomAttributes(true)) m.attributes.Add(a);
             bool explicitPersistent = m.HasAttribute(typeof(PersistentAttribute));
             bool nonPersistent = m.HasAttribute(typeof(NonPersistentAttribute));
@@ -344,7 +344,7 @@ namespace DevExpress.Xpo.Metadata
             if (p != null && (!p.CanWrite || p.GetSetMethod(true) == null)) { m.IsPersistent = false; return m; }
             m.IsPersistent = true; return m;
         }
-        static XPMemberInfo NonPersistentMember(ReflectionMemberInfo m) { m.IsPersistent = false; return m; }
+        static XPMemberInfo NonPersistentMember(ReflectionPropertyInfo m) { m.IsPersistent = false; return m; }
     }
 
 }
@@ -361,9 +361,9 @@ namespace DevExpress.Xpo.Metadata.Helpers
         public override object GetValue(object o) => (o as PersistentBase)?.GetServiceValue(name);
         public override void SetValue(object o, object v) { (o as PersistentBase)?.SetServiceValue(name, v == null ? null : ValueConvert.To(v, type)); }
     }
-    public class OptimisticLockField : ServiceField { public OptimisticLockField(XPClassInfo owner) : base(owner, "OptimisticLockField", typeof(int?)) { } }
-    public class GCRecordField : ServiceField { public GCRecordField(XPClassInfo owner) : base(owner, "GCRecord", typeof(int?)) { } }
-    public class ObjectTypeField : ServiceField { public ObjectTypeField(XPClassInfo owner) : base(owner, "ObjectType", typeof(int?)) { } }
+    public class OptimisticLockField : ServiceField { public const string StaticName = "OptimisticLockField"; public OptimisticLockField(XPClassInfo owner) : base(owner, "OptimisticLockField", typeof(int?)) { } }
+    public class GCRecordField : ServiceField { public const string StaticName = "GCRecord"; public GCRecordField(XPClassInfo owner) : base(owner, "GCRecord", typeof(int?)) { } }
+    public class ObjectTypeField : ServiceField { public const string StaticName = "ObjectType"; public ObjectTypeField(XPClassInfo owner) : base(owner, "ObjectType", typeof(int?)) { } }
 }
 namespace DevExpress.Xpo.Metadata
 {

@@ -172,6 +172,8 @@ namespace DevExpress.Xpo
         public override string ToString() => GetType().Name + "(" + (session == null ? "" : Convert.ToString(session.GetKeyValue(this))) + ")";
         public static int GetHashCode(object o) => o.GetHashCode();
 
+        static FieldsClass fields;
+        public static FieldsClass Fields => fields ?? (fields = new FieldsClass());
         /// <summary>Typed property paths for criteria (Fields.X).</summary>
         public class FieldsClass
         {

@@ -135,6 +135,7 @@ namespace DevExpress.Xpo
     }
     public class SimpleDataLayer : BaseDataLayer
     {
+        public bool SuppressReentrancyAndThreadSafetyCheck { get; set; }
         public SimpleDataLayer(IDataStore provider) : base(null, provider) { }
         public SimpleDataLayer(XPDictionary dictionary, IDataStore provider) : base(dictionary, provider) { }
     }
@@ -224,7 +225,7 @@ namespace DevExpress.Xpo
         public event ObjectChangeEventHandler ObjectChanged;
 
         BaseDataLayer Base => DataLayer as BaseDataLayer;
-        internal void EnsureSchema(XPClassInfo ci) => Base?.EnsureSchema(ci);
+        public void EnsureSchema(XPClassInfo ci) => Base?.EnsureSchema(ci);
 
         // ---------- class info helpers
         public XPClassInfo GetClassInfo(object theObject) => theObject is XPClassInfo ci ? ci : Dictionary.GetClassInfo(theObject is Type t ? t : theObject.GetType());
@@ -536,7 +537,6 @@ namespace DevExpress.Xpo
             }
             return new PurgeResult(processed, purged, 0, 0);
         }
-        public delegate object ProcessReferenceHandler(object theObject, XPMemberInfo member);
         /// <summary>Calls the handler for every loaded or stored object whose reference member points at the target.</summary>
         public void ProcessReferences(object target, ProcessReferenceHandler handler)
         {
