@@ -115,7 +115,7 @@ namespace Nordevio.Library.Logos
 		/// </summary>
 		public DirectoryInfo Directory
 		{
-			// The returned path always ends with a backslash.
+			// The returned path always ends with a directory separator.
 			get
 			{	return directory;
 			}
@@ -123,9 +123,9 @@ namespace Nordevio.Library.Logos
 			set
 			{	directory = value;
 				// File names are built by plain concatenation, so the path must end with a
-				// separator.
-				if(!directory.FullName.EndsWith(@"\"))
-					directory = new DirectoryInfo(directory.FullName + @"\");
+				// separator (this system's own, so that the logo files are found off Windows too).
+				if(!directory.FullName.EndsWith(Path.DirectorySeparatorChar.ToString()))
+					directory = new DirectoryInfo(directory.FullName + Path.DirectorySeparatorChar);
 			}
 		}
 

@@ -206,6 +206,14 @@ namespace Nordevio.Library.Sequence
 
 		}
 
+		public NordevioDocument Decode(String data)
+		{
+			Reset();
+			SetData(data);
+			try { return DecodeInternal(); }
+			finally { Reset(); }
+		}
+
 		protected String GetData()
 		{
 			StringBuilder builder = new StringBuilder();
