@@ -68,8 +68,8 @@ Public MustInherit Class NordeVio
     If Not dirPubKeys.Exists Then
       Return Nothing
     End If
-    Dim LogoRepository = New Nordevio.Library.Logos.DirectoryLogoFactory(dirPubKeys)
-    Dim generator As Nordevio.Library.NordevioQREncoder = New Nordevio.Library.NordevioQREncoder(LogoRepository)
+    Dim LogoRepository = New Global.Nordevio.Library.Logos.DirectoryLogoFactory(dirPubKeys)
+    Dim generator As Global.Nordevio.Library.NordevioQREncoder = New Global.Nordevio.Library.NordevioQREncoder(LogoRepository)
 
     Try
       Dim qrImage As Bitmap = generator.QrEncodeBase32hex(zakodovany)

@@ -86,7 +86,7 @@ namespace Nordevio.Tests
 		{
 			string text = new NordevioEncoder().EncodeDocument(Payment("Faktura"));
 			char[] chars = text.ToCharArray();
-			int i = chars.Length - 3;
+			int i = chars.Length / 2;
 			chars[i] = chars[i] == '0' ? '1' : '0';
 
 			Assert.ThrowsAny<NordevioException>(() => new NordevioEncoder().DecodeDocument(new string(chars)));
