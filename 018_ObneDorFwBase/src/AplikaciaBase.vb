@@ -7,6 +7,10 @@ Imports System.Globalization
 Public Class SpolocneAppBase
     Public Shared Property Typ As eAplikaciaTyp
     Public Shared Property SkratkaJazyka As eTypJazyka = eTypJazyka.SK
+    ''' <summary>True while the logged-in user works on behalf of another user (substitution).</summary>
+    Public Property Zastupovanie As Boolean
+    ''' <summary>Name and identification of the own organisation, written into error reports.</summary>
+    Public Property VlastnaOrganizaciaInfo As String = String.Empty
 End Class
 
 ''' <summary>

@@ -88,6 +88,7 @@ End Class
 ''' The year, period and application an application data object works in (ROT).
 ''' </summary>
 Public Class AppRokObdobieTyp
+    Implements IDisposable
     Public Property AppRok As AppRok
     Public Property Obdobie As Integer
     Public Property Aplikacia As eAplikaciaTyp
@@ -109,6 +110,10 @@ Public Class AppRokObdobieTyp
             Return Obdobie.ToString("00")
         End Get
     End Property
+    ''' <summary>Drops the year it points to; the object is not used after this.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AppRok = Nothing
+    End Sub
 End Class
 
 ''' <summary>

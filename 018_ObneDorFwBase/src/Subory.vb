@@ -102,4 +102,15 @@ Public Module Subory
         End Using
     End Function
 
+    ''' <summary> Skopíruje priečinok so všetkými podpriečinkami a súbormi (existujúce súbory prepíše). </summary>
+    Public Sub CopyDirectory(ByVal Zdroj As String, ByVal Ciel As String)
+        Directory.CreateDirectory(Ciel)
+        For Each subor In Directory.GetFiles(Zdroj)
+            File.Copy(subor, Path.Combine(Ciel, Path.GetFileName(subor)), True)
+        Next
+        For Each priecinok In Directory.GetDirectories(Zdroj)
+            CopyDirectory(priecinok, Path.Combine(Ciel, Path.GetFileName(priecinok)))
+        Next
+    End Sub
+
 End Module

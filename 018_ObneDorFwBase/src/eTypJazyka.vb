@@ -13,5 +13,7 @@ Public Enum eTypJazyka
     DE
     ' Names part 029 (ObneDor.Fw.Data) uses.
     Slovensky = SK
+    Anglicky = EN
+    Nedefinované = XX
     Ostatny = 6
 End Enum

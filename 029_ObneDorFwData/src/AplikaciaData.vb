@@ -16,7 +16,7 @@ Imports DevExpress.Xpo.Providers
 Imports ObneDor.Fw.Base
 
 
-Public Class AplikaciaData
+Partial Public Class AplikaciaData
 	Inherits AplikaciaBase
 	Implements ICloneable
 
@@ -356,7 +356,7 @@ Public Class AplikaciaData
 		If HowRess.ToUpper.Equals("FwDataRes".ToUpper) Then
 			' The resource manager is created once and then reused; the name comparison ignores
 			' case.
-			If _dxdResourceManager Is Nothing Then _dxdResourceManager = New ResourceManager(_resFW, GetType(My.Resources.FwData).Assembly)
+			If _dxdResourceManager Is Nothing Then _dxdResourceManager = New ResourceManager(_resFW, GetType(My.Resources.FwDataRes).Assembly)
 			Return _dxdResourceManager
 		Else
 			Return Nothing
@@ -730,7 +730,7 @@ Public Class AplikaciaData
 					'Vnútri zámky znova kontrola, kto bol prv..
 					If Me._auditLogZapisovac Is Nothing AndAlso Not Me._auditLogZapisovacZlyhal Then
 						Try
-							Me._auditLogZapisovac = New AuditLogZapisovac(Me, Nothing)
+							Me._auditLogZapisovac = New AuditLogZapisovac(Me)
 						Catch ex As Exception
 							Me._auditLogZapisovacZlyhal = True
 							WriteErrorLog(ex, "AuditLogZapisovac.Init", Me)

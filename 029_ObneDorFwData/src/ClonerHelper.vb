@@ -108,7 +108,7 @@ Public NotInheritable Class ClonerHelper
                     If OidList.Count > 0 Then
                         tm = OidList(OidList.Count - 1).ToString
                     End If
-                    ClonerHelper.WriteLog(String.Format("{0} - chyba: GUID {1} Popis: {2}", Now, tm, ex.Message), filePath)
+                    WriteLog(String.Format("{0} - chyba: GUID {1} Popis: {2}", Now, tm, ex.Message), filePath)
                 End Try
 
             End If
@@ -299,7 +299,7 @@ Public NotInheritable Class ClonerHelper
                     If OidList.Count > 0 Then
                         tm = OidList(OidList.Count - 1).ToString
                     End If
-                    ClonerHelper.WriteLog(String.Format("{0} - chyba: GUID {1} Popis: {2}", Now, tm, ex.Message), filePath)
+                    WriteLog(String.Format("{0} - chyba: GUID {1} Popis: {2}", Now, tm, ex.Message), filePath)
                 End Try
 
             End If
@@ -572,7 +572,7 @@ Public NotInheritable Class ClonerHelper
     ''' <param name="sourceObject">The source object.  </param>
     ''' <param name="destinationSession">The destination session.  </param>
     Public Shared Function Clone(ByVal lCanc As Boolean, ByRef OidList As List(Of String), ByVal sourceObject As IXPSimpleObject, ByVal destinationSession As Session, ByVal logfile As String) As Object
-        Return ClonerHelper.Clone(lCanc, OidList, sourceObject.Session, sourceObject, destinationSession, logfile)
+        Return Clone(lCanc, OidList, sourceObject.Session, sourceObject, destinationSession, logfile)
     End Function
 
     ''' <summary>Returns all objects of the collection from destinationSession
@@ -609,7 +609,7 @@ Public NotInheritable Class ClonerHelper
                     If OidList.Count > 0 Then
                         temp = OidList(OidList.Count - 1).ToString
                     End If
-                    ClonerHelper.WriteLog(String.Format("{0} - chyba: GUID {1} Popis: {2}", Now, temp, ex.Message), filePath)
+                    WriteLog(String.Format("{0} - chyba: GUID {1} Popis: {2}", Now, temp, ex.Message), filePath)
                 End Try
 
                 ' Checked after each item, so the batch ends right after the item that pushes the

@@ -86,7 +86,7 @@ Public Class Inicializacia
     ''' <param name="Typ">Typ</param>
     Public Shared Function VratSkupinaPodlaTypu(ByVal uow As UnitOfWorkSun, Typ As eTypUzivatel) As tUzivatelSkupina
 
-        Dim lSkupina As Obnedor.Fw.Security.Tables.tUzivatelSkupina = uow.FindObject(Of Obnedor.Fw.Security.Tables.tUzivatelSkupina)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"TypUzivatel=?", Typ))
+        Dim lSkupina As tUzivatelSkupina = uow.FindObject(Of tUzivatelSkupina)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"TypUzivatel=?", Typ))
         Return lSkupina
 
     End Function

@@ -18,7 +18,7 @@ Public Class RawDataAdapterMSSQL
 
   Public Overrides Function GetAdapter(lquery As String) As DbDataAdapter
     Dim ladapter As SqlDataAdapter
-    ladapter = New SqlDataAdapter(lquery, ConnectionProviderSql.Connection)
+    ladapter = New SqlDataAdapter(lquery, CType(ConnectionProviderSql.Connection, SqlConnection))
     Return ladapter
   End Function
 

@@ -17,7 +17,7 @@ Public Class RawDataAdapterPostgreSQL
     ''' The adapter uses the provider's existing connection, not a new one.
     ''' </summary>
     Public Overrides Function GetAdapter(lquery As String) As Common.DbDataAdapter
-        Dim lSqladapter As New Npgsql.NpgsqlDataAdapter(lquery, ConnectionProviderSql.Connection)
+        Dim lSqladapter As New Npgsql.NpgsqlDataAdapter(lquery, CType(ConnectionProviderSql.Connection, Npgsql.NpgsqlConnection))
         Return lSqladapter
     End Function
 

@@ -56,7 +56,7 @@ Public Class RawDataAdapterSQLite
         Dim lxpbasefieldUpdateDate As SQLiteParameter
         Dim lDbTypeGuid As DbType
 
-        For Each ldbfield As DBColumn In lDBTable.Columns
+        For Each ldbfield As DevExpress.Xpo.DB.DBColumn In lDBTable.Columns
             lDbTypeGuid = CType(ConnectionProviderSql, IRawDB).DajSqlDbType(ldbfield)
             lFieldList = lFieldList & li & String.Format("{0} = @{1}", ldbfield.Name, ldbfield.Name)
             lValueList = lValueList & li & String.Format("@{0}", ldbfield.Name)

@@ -19,7 +19,7 @@ Public Structure sDatoveProstredie
     Public Property ConnectionStringPreDatoveProstredie As String
 
     Public Property JeRemote As Boolean
-    Public Property Remote As sDatoveProstredieRemote
+    Public Remote As sDatoveProstredieRemote
 
     ''' <summary>
     ''' Login data for the remote profile; it goes together with JeRemote.

@@ -111,7 +111,7 @@ Public Class tPocitac
             Dim result As String = $"{Nazov} | {PocitacID}"
             ' When both values are equal after trimming, the name is shown only once, for
             ' example "PC1" rather than "PC1 | PC1".
-            If IsNotEmpty(Nazov) AndAlso IsNotEmpty(PocitacID) AndAlso Nazov.Trim() = PocitacID.Trim() Then result = Nazov.Trim()
+            If ExtensionsString.IsNotEmpty(Nazov) AndAlso ExtensionsString.IsNotEmpty(PocitacID) AndAlso Nazov.Trim() = PocitacID.Trim() Then result = Nazov.Trim()
             Return result
         End Get
     End Property

@@ -49,6 +49,16 @@ Namespace My
                 Return CType(Me("ObneDor_Fw_Data_localhost_EswMonitor"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:37441/Aplikacia.asmx")>  _
+        Public ReadOnly Property ObneDor_Fw_Data_Monitor_Aplikacia() As String
+            Get
+                Return CType(Me("ObneDor_Fw_Data_Monitor_Aplikacia"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

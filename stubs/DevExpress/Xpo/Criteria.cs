@@ -58,6 +58,8 @@ namespace DevExpress.Data.Filtering
         public static bool CriterionEquals(CriteriaOperator a, CriteriaOperator b) => ToString(a) == ToString(b);
         public static CriteriaOperator And(params CriteriaOperator[] operands) => GroupOperator.Combine(GroupOperatorType.And, operands);
         public static CriteriaOperator Or(params CriteriaOperator[] operands) => GroupOperator.Combine(GroupOperatorType.Or, operands);
+        public CriteriaOperator IsNull() => new NullOperator(this);
+        public CriteriaOperator IsNotNull() => new NotOperator(new NullOperator(this));
         public static CriteriaOperator And(IEnumerable<CriteriaOperator> operands) => GroupOperator.Combine(GroupOperatorType.And, operands);
         public static CriteriaOperator Or(IEnumerable<CriteriaOperator> operands) => GroupOperator.Combine(GroupOperatorType.Or, operands);
         public CriteriaOperator Not() => new UnaryOperator(UnaryOperatorType.Not, this);

@@ -99,6 +99,8 @@ namespace DevExpress.Xpo.Metadata
         protected readonly List<Attribute> attributes = new List<Attribute>();
         public IEnumerable<Attribute> Attributes => attributes;
         public bool HasAttribute(Type attributeType) => attributes.Any(a => attributeType.IsInstanceOfType(a));
+        // By the attribute's type name (short or full), as XPO allows for attributes of other assemblies.
+        public bool HasAttribute(string attributeTypeName) => attributes.Any(a => a.GetType().Name == attributeTypeName || a.GetType().FullName == attributeTypeName);
         public Attribute FindAttributeInfo(Type attributeType) => attributes.FirstOrDefault(a => attributeType.IsInstanceOfType(a));
         public Attribute GetAttributeInfo(Type attributeType) => FindAttributeInfo(attributeType) ?? throw new ArgumentException(attributeType.Name + " not found");
         public void AddAttribute(Attribute attribute) { attributes.Add(attribute); }

@@ -135,7 +135,7 @@ namespace DevExpress.Xpo
     }
     public class SimpleDataLayer : BaseDataLayer
     {
-        public bool SuppressReentrancyAndThreadSafetyCheck { get; set; }
+        public static bool SuppressReentrancyAndThreadSafetyCheck { get; set; }
         public SimpleDataLayer(IDataStore provider) : base(null, provider) { }
         public SimpleDataLayer(XPDictionary dictionary, IDataStore provider) : base(dictionary, provider) { }
     }
@@ -183,6 +183,14 @@ namespace DevExpress.Xpo
         public Session(IDataLayer layer, params IDisposable[] disposeOnDisconnect) { dataLayer = layer; this.disposeOnDisconnect = disposeOnDisconnect; }
         public Session(IDataLayer layer) : this(layer, null) { }
         public Session(IObjectLayer layer, params IDisposable[] disposeOnDisconnect) { objectLayer = layer; dataLayer = layer?.DataLayer; this.disposeOnDisconnect = disposeOnDisconnect; }
+        // A layer passed under the program's own layer interface (a data layer that is also an
+        // IDataLayer or IObjectLayer): taken as whichever of the two it is.
+        public Session(object layer, params IDisposable[] disposeOnDisconnect)
+        {
+            if (layer is IObjectLayer ol) { objectLayer = ol; dataLayer = ol.DataLayer; }
+            else dataLayer = (IDataLayer)layer;
+            this.disposeOnDisconnect = disposeOnDisconnect;
+        }
         XPDictionary dictionary;
 
         public IDataLayer DataLayer
@@ -799,11 +807,6 @@ namespace DevExpress.Xpo
         public static Session DefaultSession => XpoDefault.Session;
     }
 
-    public class PurgeResult
-    {
-        public PurgeResult(int processed, int purged, int nonPurged, int referencedByNonDeletedObjects) { Processed = processed; Purged = purged; NonPurged = nonPurged; ReferencedByNonDeletedObjects = referencedByNonDeletedObjects; }
-        public int Processed { get; } public int Purged { get; } public int NonPurged { get; } public int ReferencedByNonDeletedObjects { get; }
-    }
     /// <summary>Checks that the XPObjectType records the typed objects need exist.</summary>
     public class ObjectTypesManager
     {
@@ -820,6 +823,7 @@ namespace DevExpress.Xpo
         public UnitOfWork(IDataLayer layer, params IDisposable[] disposeOnDisconnect) : base(layer, disposeOnDisconnect) { }
         public UnitOfWork(IDataLayer layer) : base(layer) { }
         public UnitOfWork(IObjectLayer layer, params IDisposable[] disposeOnDisconnect) : base(layer, disposeOnDisconnect) { }
+        public UnitOfWork(object layer, params IDisposable[] disposeOnDisconnect) : base(layer, disposeOnDisconnect) { }
         public override bool InTransaction => true;
         public virtual void CommitChanges() => CommitTransaction();
         public System.Threading.Tasks.Task CommitChangesAsync() { CommitChanges(); return System.Threading.Tasks.Task.FromResult(0); }
@@ -835,5 +839,23 @@ namespace DevExpress.Xpo
         public T GetNestedObject<T>(T obj) => obj == null ? default(T) : (T)GetObjectByKey(obj.GetType(), Parent.GetKeyValue(obj));
         public object GetNestedObject(object obj) => obj == null ? null : GetObjectByKey(obj.GetType(), Parent.GetKeyValue(obj));
         public T GetParentObject<T>(T obj) => obj == null ? default(T) : (T)Parent.GetObjectByKey(obj.GetType(), GetKeyValue(obj), true);
+    }
+}
+namespace DevExpress.Xpo.Helpers
+{
+    public class PurgeResult
+    {
+        public PurgeResult(int processed, int purged, int nonPurged, int referencedByNonDeletedObjects) { Processed = processed; Purged = purged; NonPurged = nonPurged; ReferencedByNonDeletedObjects = referencedByNonDeletedObjects; }
+        public int Processed { get; } public int Purged { get; } public int NonPurged { get; } public int ReferencedByNonDeletedObjects { get; }
+    }
+    /// <summary>A dictionary keyed by object identity (reference equality).</summary>
+    public class ObjectDictionary<T> : Dictionary<object, T>
+    {
+        sealed class RefEq : IEqualityComparer<object>
+        {
+            public new bool Equals(object a, object b) => ReferenceEquals(a, b);
+            public int GetHashCode(object o) => System.Runtime.CompilerServices.RuntimeHelpers.GetHashCode(o);
+        }
+        public ObjectDictionary() : base(new RefEq()) { }
     }
 }
