@@ -1,0 +1,34 @@
+''' <summary>
+''' A SQLite data environment as the program joins it: a tDatoveProstredie record names the provider,
+''' folder and database, ConnectionSun.DajConnectionString makes its connection string and
+''' AplikaciaData.NastavDefaultDataLayerSun opens it and creates the schema.
+''' </summary>
+Public Class Prostredie
+    Implements IDisposable
+
+    Public ReadOnly Adresar As String = Path.Combine(Path.GetTempPath(), "fwdata-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly App As AplikaciaData
+    Public ReadOnly Zaznam As tDatoveProstredie
+    Public ReadOnly AppDP As AplikaciaData
+    Public ReadOnly UowDP As UnitOfWorkSun
+
+    Public Sub New()
+        Directory.CreateDirectory(Adresar)
+        App = New AplikaciaData(eAplikaciaTyp.Data, New SpolocneAppData())
+        ' The year and period the user works in (chosen after login).
+        App.ROT = New AppRokObdobieTyp With {.AppRok = New AppRok With {.Rok = Now.Year.ToString()}, .Obdobie = Now.Month, .Aplikacia = eAplikaciaTyp.Data}
+        ' The environment's own record lives in a unit of work of its own (DatoveProstredia.db).
+        AppDP = New AplikaciaData(eAplikaciaTyp.Data, New SpolocneAppData())
+        AppDP.NastavDefaultDataLayerSun(SQLiteConnectionProvider.GetConnectionString(Path.Combine(Adresar, "DatoveProstredia.db")), AutoCreateOption.DatabaseAndSchema)
+        UowDP = New UnitOfWorkSun(AppDP)
+        Zaznam = New tDatoveProstredie(UowDP) With {.Nazov = "Test", .XpoProvider = eXPOProviders.SQLite, .Server = Adresar, .Databaza = "firma"}
+        App.NastavDefaultDataLayerSun(ConnectionSun.DajConnectionString(Zaznam), AutoCreateOption.DatabaseAndSchema)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            App.Dispose()
+        Catch
+        End Try
+    End Sub
+End Class
