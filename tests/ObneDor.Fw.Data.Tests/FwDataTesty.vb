@@ -15,4 +15,58 @@ Public Class FwDataTesty
         End Using
     End Sub
 
+    <Fact>
+    Public Sub HesloJeVDatabazeSifrovane()
+        Using p As New Prostredie()
+            Using uow As New UnitOfWorkSun(p.App)
+                Dim u As New tUzivatel(uow) With {.LoginMeno = "fero", .Heslo = "tajne"}
+                uow.CommitChanges()
+                Dim ulozene = TryCast(uow.ExecuteScalar("SELECT Heslo FROM tUzivatelBase WHERE LoginMeno = 'fero'"), Byte())
+                Assert.NotNull(ulozene)
+                Assert.Equal("tajne", New Encryption().Decrypt(ulozene))
+                Assert.DoesNotContain("tajne", Text.Encoding.UTF8.GetString(ulozene))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KriteriaVyberuVXPCollectionSun()
+        Using p As New Prostredie()
+            Using uow As New UnitOfWorkSun(p.App)
+                For Each meno In {"anna", "adam", "boris"}
+                    Dim u As New tUzivatel(uow) With {.LoginMeno = meno}
+                Next
+                uow.CommitChanges()
+            End Using
+            Using uow As New UnitOfWorkSun(p.App)
+                Dim vyber As New XPCollectionSun(uow, GetType(tUzivatel), CriteriaOperator.Parse("StartsWith(LoginMeno, ?)", "a"), New SortProperty("LoginMeno", SortingDirection.Ascending))
+                Assert.Equal({"adam", "anna"}, vyber.Cast(Of tUzivatel).Select(Function(u) u.LoginMeno).ToArray())
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PravaPouzivatelaPodlaSkupiny()
+        Using p As New Prostredie()
+            Opravnenie.VytvorCiselnikZakladnychOpravneni(p.App)
+            Using uow As New UnitOfWorkSun(p.App)
+                Dim skupina As New tUzivatelSkupina(uow) With {.LoginMeno = "Uctovnici", .TypUzivatel = eTypUzivatel.AdminSkupina}
+                ' As the group's edit form does for a new group.
+                Opravnenie.InicializujOpravneniaSolo(skupina, uow)
+                Dim u As New tUzivatel(uow) With {.LoginMeno = "eva", .Skupina = skupina}
+                uow.CommitChanges()
+                ' The group allows managing data environments; the user defers to the group.
+                Opravnenie.NajdiOpravnenie(skupina, "EditovatDatoveProstredie").Pristup = ePristup.Povolené
+                uow.CommitChanges()
+            End Using
+            Using uow As New UnitOfWorkSun(p.App)
+                Dim u = uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", "eva"))
+                Dim pravo = Opravnenie.NajdiOpravnenie(u, "EditovatDatoveProstredie")
+                Assert.Equal(ePristup.Skupina, pravo.Pristup)
+                Assert.Equal(ePristup.Povolené, pravo.AktualnyPristup)
+                Assert.Equal(ePristup.Zakázané, Opravnenie.NajdiOpravnenie(u, "SpravaTabuliek").AktualnyPristup)
+            End Using
+        End Using
+    End Sub
+
 End Class

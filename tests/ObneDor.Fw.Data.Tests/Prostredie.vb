@@ -17,11 +17,11 @@ Public Class Prostredie
         App = New AplikaciaData(eAplikaciaTyp.Data, New SpolocneAppData())
         ' The year and period the user works in (chosen after login).
         App.ROT = New AppRokObdobieTyp With {.AppRok = New AppRok With {.Rok = Now.Year.ToString()}, .Obdobie = Now.Month, .Aplikacia = eAplikaciaTyp.Data}
-        ' The environment's own record lives in a unit of work of its own (DatoveProstredia.db).
+        ' A SQLite environment keeps the database file's path in Databaza. Its own record lives in a unit of work of its own (DatoveProstredia.db).
         AppDP = New AplikaciaData(eAplikaciaTyp.Data, New SpolocneAppData())
         AppDP.NastavDefaultDataLayerSun(SQLiteConnectionProvider.GetConnectionString(Path.Combine(Adresar, "DatoveProstredia.db")), AutoCreateOption.DatabaseAndSchema)
         UowDP = New UnitOfWorkSun(AppDP)
-        Zaznam = New tDatoveProstredie(UowDP) With {.Nazov = "Test", .XpoProvider = eXPOProviders.SQLite, .Server = Adresar, .Databaza = "firma"}
+        Zaznam = New tDatoveProstredie(UowDP) With {.Nazov = "Test", .XpoProvider = eXPOProviders.SQLite, .Databaza = Path.Combine(Adresar, "firma")}
         App.NastavDefaultDataLayerSun(ConnectionSun.DajConnectionString(Zaznam), AutoCreateOption.DatabaseAndSchema)
     End Sub
 
