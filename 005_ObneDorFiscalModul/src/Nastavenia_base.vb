@@ -33,6 +33,9 @@ Public Class Nastavenia
     ' Added from part 037's copy of this class: logs every request/response of the TCP driver.
     Public Property EnableTcpLog As Integer = 1
 
+    ' Path of FiServ.exe that the TCP driver starts; empty means its standard install folder.
+    Public Property FiServCesta As String = ""
+
     ''' <summary>
     ''' Uloz saves every public readable property and Nacitaj loads every writable one. A new
     ''' property therefore becomes a setting, and its type must be one that GetValueFromNodeList

@@ -1,12 +1,12 @@
 Imports ObneDor.FiscalModul.ElcomComm
 
 Public Class frmServisnaPrehliadka
-   Dim fisc As FM
+   Dim fisc As Object
    Dim Datum As Date
    Dim DatumZablokovania As Date
    Dim StavOdblokovania As Integer = 0
 
-   Sub New(ByVal Fiskal As FM, ByVal DatumPrehliadky As Date, ByVal DatumBlokovania As Date)
+   Sub New(ByVal Fiskal As Object, ByVal DatumPrehliadky As Date, ByVal DatumBlokovania As Date)
       InitializeComponent()
 
       fisc = Fiskal

@@ -43,3 +43,20 @@ Public Enum ePolozkaTyp As Integer
 End Enum
 
 End Namespace
+
+Namespace ElcomTcp
+
+Friend Enum eDatumTyp As Integer
+    Aktualny
+    ZaciatokObchodnehoDna
+    Fiskalizacia
+    PoslednaDU
+    PoslednyMasterReset
+End Enum
+
+Friend Enum eFiscalMemoryTabulkaTyp As Integer
+    DenneUzavierky
+    Hlavicky
+End Enum
+
+End Namespace

@@ -456,9 +456,9 @@ Partial Public Class FM
 		' reply.
 		Tcp.BufferReset()
 
-		If Tcp.Send(XmlStringPoziadavka) = TcpIO.eTcpRes.Ok Then
+		If Tcp.Send(XmlStringPoziadavka) = eTcpIOChyby.OK Then
 
-			If Tcp.Read(strData, TimeOut) = TcpIO.eTcpRes.Ok Then
+			If Tcp.Read(strData, TimeOut) = eTcpIOChyby.OK Then
 
 				' A "PONG" reply, or a reply for a different command, returns False with no
 				' message and no log entry.

@@ -652,9 +652,10 @@ Partial Public Class FM
     End Function
 
     Private Function FiServStart() As Boolean
-        ' The server is only looked for at this fixed path under the x86 Program Files folder; if
-        ' it is missing, the method returns False without starting anything.
-        Dim SpustitelnyFiServ As New FileInfo(Path.Combine(VratProgramFilesX86Adresar(), "ObneDor\EFox\FiServ\FiServ.exe"))
+        ' The server is looked for at the path the FiServCesta setting names, else at this fixed
+        ' path under the x86 Program Files folder; if it is missing, the method returns False
+        ' without starting anything.
+        Dim SpustitelnyFiServ As New FileInfo(If(String.IsNullOrEmpty(Nastavenia.FiServCesta), Path.Combine(VratProgramFilesX86Adresar(), "ObneDor\EFox\FiServ\FiServ.exe"), Nastavenia.FiServCesta))
 
         If Not SpustitelnyFiServ.Exists Then Return False
 
