@@ -1,6 +1,7 @@
 Imports System.IO.Ports
 
-Namespace TelbetecComm
+' Helpers of the ElcomComm driver (this file was filed under TelbetecComm).
+Namespace ElcomComm
 
     Partial Public Class FM
 
@@ -13,10 +14,8 @@ Namespace TelbetecComm
         ''' prp_deviceProductModelDescription only by GetProductModelDescription. Both keep their
         ''' last value when a query fails.
         ''' </summary>
-        Private prp_paymentsRegistration As Boolean
-        'registrace plateb
-
-        Private prp_deviceProductModelDescription As String
+        'registrace plateb: prp_paymentsRegistration and prp_deviceProductModelDescription are
+        'declared with the other fields in ElcomComm/FM.vb.
 #End Region
 #End Region
 
