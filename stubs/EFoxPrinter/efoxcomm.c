@@ -20,7 +20,6 @@
 static int sock[MAXH];
 static char *resp[MAXH];
 static int lastErr[MAXH];
-static char printerType[64];
 
 static const char *I(int v)
 {
@@ -123,10 +122,7 @@ int GetLastCommandResponse(int h, char *buf, int len)
     return (int)strlen(buf);
 }
 
-int BeginSimpleInvoice(int h, const char *id) { return call(h, "BeginSimpleInvoice", 1, id); }
 int EndFiscalReceipt(int h, unsigned char separation) { return call(h, "EndFiscalReceipt", 1, I(separation)); }
-int PrintSubtotalNum(int h, int amount, const char *pos) { return call(h, "PrintSubtotalNum", 1, I(amount)); }
-int PaymentNum(int h, int total, int pay, const char *desc, const char *pre, const char *pos) { return call(h, "PaymentNum", 3, I(total), I(pay), desc); }
 int PrintRecMessage(int h, int type, const char *msg) { return call(h, "PrintRecMessage", 2, I(type), msg); }
 int BeginNonFiscal(int h) { return call(h, "BeginNonFiscal", 0); }
 int EndNonFiscal(int h, int separation) { return call(h, "EndNonFiscal", 1, I(separation)); }
@@ -141,11 +137,12 @@ int SetConfigValue(int h, const char *name, const char *value)
 {
     if (!name || !*name) return -107;
     if (!value) return -108;
-    if (strcmp(name, "Printer_type") != 0) return -103;
-    snprintf(printerType, sizeof printerType, "%s", value);
-    return 0;
+    return strcmp(name, "Printer_type") == 0 ? 0 : -103;
 }
 
+int BeginSimpleInvoice(int h, const char *id) { return call(h, "BeginSimpleInvoice", 1, id); }
+int PrintSubtotalNum(int h, int amount, const char *pos) { return call(h, "PrintSubtotalNum", 1, I(amount)); }
+int PaymentNum(int h, int total, int pay, const char *desc, const char *pre, const char *pos) { return call(h, "PaymentNum", 3, I(total), I(pay), desc); }
 int BeginSaleReceipt(int h, const char *id) { return call(h, "BeginReceipt", 3, "1", "0", id); }
 int SaleItemNum(int h, int type, const char *name, int price, int qty, int vat, int unitPrice, const char *unitName, const char *pre, const char *pos)
 { return call(h, "SaleItemNum", 6, I(type), name, I(price), I(qty), I(vat), I(unitPrice)); }
