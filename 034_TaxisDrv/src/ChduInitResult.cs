@@ -1,7 +1,7 @@
 using System;
 using TaxisDrv.Common;
 
-internal sealed class ChduInitResult
+internal sealed partial class ChduInitResult
 {
 	internal ChduInitResult()
 	{

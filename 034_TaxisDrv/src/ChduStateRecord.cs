@@ -6,7 +6,7 @@ using TaxisDrv.CHDU;
 /// limits, DateTime.MinValue for unset dates, and zero for counters and amounts. Owner, product and
 /// email are not set there, so they start null, and minUsers starts at 0.
 /// </summary>
-internal sealed class ChduStateRecord
+internal sealed partial class ChduStateRecord
 {
 	internal ChduStateRecord()
 	{

@@ -2,7 +2,7 @@ using System;
 using System.Globalization;
 using System.Text;
 
-internal sealed class LicenseCrypto
+internal sealed partial class LicenseCrypto
 {
 	internal static long ExpectedModulo = 17L;
 

@@ -5,7 +5,7 @@ using System.IO.Ports;
 /// Fields are laid out in declaration order, the default for a struct. Reordering or removing any
 /// field, including the reserved ones, shifts the offsets of every field that follows.
 /// </summary>
-internal struct SerialDcb
+internal partial struct SerialDcb
 {
 	internal uint baudRate;
 

@@ -25,14 +25,14 @@ namespace TaxisDrv
         }
         public static void WriteDirectoryHash(string path)
         {
-            File.WriteAllText(Path.Combine(path, PrintDefinitions.HASH_FILENAME), ComputeDirectoryHash(path));
+            File.WriteAllText(Path.Combine(path, Print.PrintDefinitions.HASH_FILENAME), ComputeDirectoryHash(path));
         }
         /// <summary>
         /// A missing hash file counts as a match only when noErrorOnMissing is true.
         /// </summary>
         public static bool CompareDirectoryHash(string path, bool noErrorOnMissing)
         {
-            string srPath = Path.Combine(path, PrintDefinitions.HASH_FILENAME);
+            string srPath = Path.Combine(path, Print.PrintDefinitions.HASH_FILENAME);
             if (!File.Exists(srPath))
                 return noErrorOnMissing;
             string savedHash = File.ReadAllText(srPath);

@@ -19,7 +19,7 @@ namespace TaxisDrv
         public Settings()
         {
             FsServiceTimeout = 2000;
-            ChduSettings = new TaxisDrv.CHDU.ChduDriverSettings();
+            ChduSettings = new global::TaxisDrv.CHDU.ChduDriverSettings();
         }
         string apiKey;
         string dkp;
@@ -27,7 +27,7 @@ namespace TaxisDrv
         string printTemplatesPath;
         int fsServiceTimeout;
         string outputhReportPath;
-        TaxisDrv.CHDU.ChduDriverSettings chduSettings;
+        global::TaxisDrv.CHDU.ChduDriverSettings chduSettings;
         bool isSetupMode;
         GetParamValueHandler workerGetParamValueHandler;
         CheckPrinterStatusEventHandler workerCheckPrinterStatus;
@@ -45,7 +45,7 @@ namespace TaxisDrv
         public string PrintTemplatesPath { get { return printTemplatesPath; } set { printTemplatesPath = value; } }
         public int FsServiceTimeout { get { return fsServiceTimeout; } set { fsServiceTimeout = value; } }
         public string OutputhReportPath { get { return outputhReportPath; } set { outputhReportPath = value; } }
-        public TaxisDrv.CHDU.ChduDriverSettings ChduSettings { get { return chduSettings; } set { chduSettings = value; } }
+        public global::TaxisDrv.CHDU.ChduDriverSettings ChduSettings { get { return chduSettings; } set { chduSettings = value; } }
         public bool IsSetupMode { get { return isSetupMode; } set { isSetupMode = value; } }
         /// <summary>
         /// Callback used to fetch parameter values. It stays null until the host sets it.

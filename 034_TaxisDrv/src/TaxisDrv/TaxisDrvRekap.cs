@@ -13,7 +13,7 @@ namespace TaxisDrv
     /// <summary>
     /// Trieda reprezentujuca rekapitulaciu DPH tlace uctovneho dokladu.
     /// </summary>
-    public class TaxisDrvRekap : IXmlSerializable, ICloneable
+    public partial class TaxisDrvRekap : IXmlSerializable, ICloneable
     {
         #region Members
         /// <summary>

@@ -77,7 +77,9 @@ namespace TaxisDrv.CHDU
         /// only. With Hardware = 1 and ReceiptData = 2 its value is 3, while All is 7.
         /// </summary>
         AllRuning = Hardware | ReceiptData,
-        All = Hardware | ReceiptData | Initialize
+        All = Hardware | ReceiptData | Initialize,
+        OperationTime = 0x00000008,
+        AutoInvalidStamp = 0x00000010
     }
 }
 namespace TaxisDrv
@@ -209,7 +211,9 @@ namespace TaxisDrv.CHDU
     {
         Undefined = 0,
         SlotA = 1,
-        SlotB = 2
+        SlotB = 2,
+        Default = 3,
+        Settings = 4
     }
 }
 namespace TaxisDrv.CHDU
@@ -232,6 +236,7 @@ namespace TaxisDrv.CHDU
         CD = 0x1,
         CTS = 0x2,
         DSR = 0x3,
+        None = 0x4,
     }
 }
 namespace TaxisDrv.CHDU
@@ -253,6 +258,7 @@ namespace TaxisDrv.CHDU
     {
         Messages = 0,
         Chdu = 0x1,
+        File = Messages,
     }
 }
 namespace TaxisDrv.Common
@@ -304,7 +310,9 @@ namespace TaxisDrv.CHDU
         Binary = 2,
         Text = 3,
         SepareText = 4,
-        Bytes = 5
+        Bytes = 5,
+        Hexa = Hex,
+        Normal = 6
     }
 }
 namespace TaxisDrv.CHDU
@@ -373,7 +381,8 @@ namespace TaxisDrv.CHDU
         ReLoginLocationFailFS = 0x23,
         BeforeLoginMessage = 0x24,
         LicenseTaxIS = 0x25,
-        ChangePayment = 0x26
+        ChangePayment = 0x26,
+        Empty = 0x3f
     }
 }
 namespace TaxisDrv.CHDU
@@ -454,6 +463,7 @@ namespace TaxisDrv.WebClient
         Z = 4,
         OZ = 5,
         VP = 6,
+        S = 7,
     }
 }
 namespace TaxisDrv.CHDU

@@ -3,12 +3,12 @@ using System.Collections.Generic;
 using System.Globalization;
 using System.IO;
 using System.Xml;
-using PrireTia;
-using PrireTia.CHDU;
-using PrireTia.Common;
-using PrireTia.Print;
+using TaxisDrv;
+using TaxisDrv.CHDU;
+using TaxisDrv.Common;
+using TaxisDrv.Print;
 
-namespace PrireTia.WebClient {
+namespace TaxisDrv.WebClient {
 
     public class DataMessage {
         internal int KItemCount;
@@ -19,7 +19,7 @@ namespace PrireTia.WebClient {
         internal bool HasZItems;
         internal int OutOfVatItemCount;
         internal int PendingCount;
-        internal PrireTiaRekap VatSummary;
+        internal TaxisDrvRekap VatSummary;
         public string receiptNumber;
         public string invoiceNumber;
         public string paragonNumber;
@@ -71,7 +71,7 @@ namespace PrireTia.WebClient {
         /// The default is chosen from a global flag when the object is created. A later change to
         /// that flag does not affect instances that already exist.
         /// </summary>
-        public string exception = (PrireTia.ExceptionState48 ? IdentityDataConstants.Ekm : IdentityDataConstants.any);
+        public string exception = (TaxisDrv.ExceptionState48 ? IdentityDataConstants.Ekm : IdentityDataConstants.any);
         public List<ReceiptItem> items = new List<ReceiptItem>();
         public int sendingCount = 1;
         public string municipality;
@@ -94,7 +94,7 @@ namespace PrireTia.WebClient {
         public DataMessage(bool blankMessage) {
             blank = true;
             receiptType = DataMessageConstants.RECEIPT_TYPE_REGULAR;
-            receiptId = PrireTiaKeyStore.firstStampFakeValue;
+            receiptId = TaxisDrvKeyStore.firstStampFakeValue;
             swId = "MideDex";
             createDateDT = DateTime.Now;
             issueDateDT = createDateDT;
@@ -146,7 +146,7 @@ namespace PrireTia.WebClient {
             // were loaded from the request.
             try {
                 if(string.IsNullOrEmpty(receiptId)) {
-                    CreateSecurityCodes(PrireTia.ActiveKeyStore);
+                    CreateSecurityCodes(TaxisDrv.ActiveKeyStore);
                 }
             } catch(Exception) { }
             if(paramsStore != null) {
@@ -189,7 +189,7 @@ namespace PrireTia.WebClient {
         /// </summary>
         internal void MergeVatSummary() {
             if(VatSummary == null) {
-                VatSummary = new PrireTiaRekap();
+                VatSummary = new TaxisDrvRekap();
             }
             foreach(ReceiptItem item in items) {
                 VatSummary.AddReceiptItem(item);
@@ -199,12 +199,12 @@ namespace PrireTia.WebClient {
         /// <summary>
         /// OKP is derived from the PKP just computed, so pkp must be assigned first.
         /// </summary>
-        public void CreateSecurityCodes(PrireTiaKeyStore eKasaKeyStore) {
+        public void CreateSecurityCodes(TaxisDrvKeyStore eKasaKeyStore) {
             pkp = ComputePkp(eKasaKeyStore);
             okp = ComputeOkp(eKasaKeyStore, pkp);
         }
 
-        private string ComputePkp(PrireTiaKeyStore eKasaKeyStore) {
+        private string ComputePkp(TaxisDrvKeyStore eKasaKeyStore) {
             // The fields are joined with ";" in a fixed order, and any null field becomes an empty
             // segment. Changing the order or the separator changes the resulting PKP. For example,
             // Dic "123", cash register "X", type "PD", number "7", date "2020-01-02T03:04:05" and
@@ -213,7 +213,7 @@ namespace PrireTia.WebClient {
             return eKasaKeyStore.ComputePKP(plaintext);
         }
 
-        private string ComputeOkp(PrireTiaKeyStore eKasaKeyStore, string pkp) {
+        private string ComputeOkp(TaxisDrvKeyStore eKasaKeyStore, string pkp) {
             return eKasaKeyStore.ComputeOKP(pkp);
         }
 
@@ -465,7 +465,7 @@ namespace PrireTia.WebClient {
                                             // be set, by the header element, before the items are
                                             // read.
                                             if(string.IsNullOrEmpty(item.vatLevel)) {
-                                                item.vatLevel = PrireTiaPovoleneSadzbyDPH.GetUrovenS(this.createDateDT, item.NumericUnitPrice);
+                                                item.vatLevel = TaxisDrvPovoleneSadzbyDPH.GetUrovenS(this.createDateDT, item.NumericUnitPrice);
                                             }
                                             switch(item.ItemKind) {
                                                 case ReceiptItemType.VP:
@@ -564,7 +564,7 @@ namespace PrireTia.WebClient {
                     }
                 }
             } catch(Exception exc) {
-                throw new PrireTiaWebClientException(PrireTiaErrorCode.WebClient.InputParseError, exc.Message, exc, xml);
+                throw new TaxisDrvWebClientException(TaxisDrvErrorCode.WebClient.InputParseError, exc.Message, exc, xml);
             }
 
             // Any location field makes the message a location report, which overrides the type
@@ -1072,10 +1072,10 @@ namespace PrireTia.WebClient {
         /// Returns a clone of the summary, so changes made by the caller do not reach this message.
         /// Returns null when there is no summary.
         /// </summary>
-        public PrireTiaRekap getRekapitulaciaDPH() {
-            PrireTiaRekap summary = null;
+        public TaxisDrvRekap getRekapitulaciaDPH() {
+            TaxisDrvRekap summary = null;
             if(this.VatSummary != null) {
-                summary = this.VatSummary.Clone() as PrireTiaRekap;
+                summary = this.VatSummary.Clone() as TaxisDrvRekap;
             }
             return summary;
         }

@@ -3,16 +3,16 @@ using System.Collections.Generic;
 using System.Text;
 using System.Security.Cryptography;
 using System.IO;
-using PrireTia.Common;
-using PrireTia.Print;
+using TaxisDrv.Common;
+using TaxisDrv.Print;
 using System.Security.Cryptography.X509Certificates;
 using System.Security.Cryptography.Xml;
 
-namespace PrireTia.WebClient
+namespace TaxisDrv.WebClient
 {
     public class MessageCreator
     {
-        private PrireTiaKeyStore eKasaKeyStore;
+        private TaxisDrvKeyStore eKasaKeyStore;
 
         private String binarySecurityTokenId;
         private String signatureId;
@@ -20,13 +20,13 @@ namespace PrireTia.WebClient
         private String SecTokenRefId;
         private String KeyInfoId;
 
-        internal static DateTime ChangeDate = PrireTiaPovoleneSadzbyDPH.DphChangeDate;
+        internal static DateTime ChangeDate = TaxisDrvPovoleneSadzbyDPH.DphChangeDate;
 
         /// <summary>
         /// Sets key store with x509 certificate and private key.
         /// </summary>
         /// <param name="eKasaKeyStore"> Class representing key store with x509 certificate and private key.</param>
-        public void setKeyStore(PrireTiaKeyStore eKasaKeyStore)
+        public void setKeyStore(TaxisDrvKeyStore eKasaKeyStore)
         {
             this.eKasaKeyStore = eKasaKeyStore;
         }
@@ -416,7 +416,7 @@ namespace PrireTia.WebClient
             {
                 // The digest is taken over the body string exactly as it is serialized, so any
                 // whitespace or attribute-order change alters it.
-                string DigestValue = PrireTiaKeyStore.CreateDigestValue(body);
+                string DigestValue = TaxisDrvKeyStore.CreateDigestValue(body);
                 output.setOutput(sr);
 
                 output.startTag(ResourceDecoder.Lookup(1840696876));
@@ -481,7 +481,7 @@ namespace PrireTia.WebClient
         }
 
         /// <summary>
-        /// This method throws `PrireTiaWebClientValidateInputException` at the first rule that
+        /// This method throws `TaxisDrvWebClientValidateInputException` at the first rule that
         /// fails. It does not collect all the errors.
         /// </summary>
         internal void ValidateMessage(DataMessage msg)
@@ -492,12 +492,12 @@ namespace PrireTia.WebClient
                 // both count as missing.
                 if (msg.streetName == null || msg.streetName == String.Empty)
                 {
-                    throw new PrireTiaWebClientValidateInputException("Ak je definovaná 'Adresa' - POVINNÝ bod, je povinné zadanie bodu - Názov ulice");
+                    throw new TaxisDrvWebClientValidateInputException("Ak je definovaná 'Adresa' - POVINNÝ bod, je povinné zadanie bodu - Názov ulice");
                 }
 
                 if (msg.municipality.Length > 100)
                 {
-                    throw new PrireTiaWebClientValidateInputException("Povolená je maximálna veľkosť atribútu - 'municipality' = 100 znakov");
+                    throw new TaxisDrvWebClientValidateInputException("Povolená je maximálna veľkosť atribútu - 'municipality' = 100 znakov");
                 }
             }
 
@@ -507,12 +507,12 @@ namespace PrireTia.WebClient
             {
                 if (msg.municipality == null || msg.municipality == String.Empty)
                 {
-                    throw new PrireTiaWebClientValidateInputException("Ak je definovaná 'Adresa' - POVINNÝ bod, je povinné zadanie bodu - Názov obce");
+                    throw new TaxisDrvWebClientValidateInputException("Ak je definovaná 'Adresa' - POVINNÝ bod, je povinné zadanie bodu - Názov obce");
                 }
 
                 if (msg.streetName.Length > 100)
                 {
-                    throw new PrireTiaWebClientValidateInputException("Povolená je maximálna veľkosť atribútu - 'streetName' = 100 znakov");
+                    throw new TaxisDrvWebClientValidateInputException("Povolená je maximálna veľkosť atribútu - 'streetName' = 100 znakov");
                 }
             }
 
@@ -522,12 +522,12 @@ namespace PrireTia.WebClient
             {
                 if (msg.axisY == null || msg.axisY == String.Empty)
                 {
-                    throw new PrireTiaWebClientValidateInputException("Ak je definovaná 'Adresa v GPS súradniciach' - POVINNÝ bod, je povinné zadanie bodu - GPS Y-koordinát");
+                    throw new TaxisDrvWebClientValidateInputException("Ak je definovaná 'Adresa v GPS súradniciach' - POVINNÝ bod, je povinné zadanie bodu - GPS Y-koordinát");
                 }
 
                 if (msg.axisX.Length > 20)
                 {
-                    throw new PrireTiaWebClientValidateInputException("Povolená je maximálna veľkosť atribútu - 'axisX' = 20 znakov");
+                    throw new TaxisDrvWebClientValidateInputException("Povolená je maximálna veľkosť atribútu - 'axisX' = 20 znakov");
                 }
             }
 
@@ -535,18 +535,18 @@ namespace PrireTia.WebClient
             {
                 if (msg.axisX == null || msg.axisX == String.Empty)
                 {
-                    throw new PrireTiaWebClientValidateInputException("Ak je definovaná 'Adresa v GPS súradniciach' - POVINNÝ bod, je povinné zadanie bodu - GPS X-koordinát");
+                    throw new TaxisDrvWebClientValidateInputException("Ak je definovaná 'Adresa v GPS súradniciach' - POVINNÝ bod, je povinné zadanie bodu - GPS X-koordinát");
                 }
 
                 if (msg.axisY.Length > 20)
                 {
-                    throw new PrireTiaWebClientValidateInputException("Povolená je maximálna veľkosť atribútu - 'axisY' = 20 znakov");
+                    throw new TaxisDrvWebClientValidateInputException("Povolená je maximálna veľkosť atribútu - 'axisY' = 20 znakov");
                 }
             }
 
             if (msg.paragonNumber != null && msg.paragonNumber.Length > 10)
             {
-                throw new PrireTiaWebClientValidateInputException("Povolená je maximálna veľkosť atribútu - 'paragonNumber' = 10 znakov");
+                throw new TaxisDrvWebClientValidateInputException("Povolená je maximálna veľkosť atribútu - 'paragonNumber' = 10 znakov");
             }
 
             // `CustomerId` and `CustomerIdType` must both be set or both be left empty.
@@ -554,20 +554,20 @@ namespace PrireTia.WebClient
             {
                 if (String.IsNullOrEmpty(msg.CustomerId) || String.IsNullOrEmpty(msg.CustomerIdType))
                 {
-                    throw new PrireTiaWebClientValidateInputException("Pre definíciu Adresy pre údaje z dokladu, musia byť definované oba body - 'receiptPaymentDocumentData' a 'invoicePaymentAdditionalData'");
+                    throw new TaxisDrvWebClientValidateInputException("Pre definíciu Adresy pre údaje z dokladu, musia byť definované oba body - 'receiptPaymentDocumentData' a 'invoicePaymentAdditionalData'");
                 }
             }
 
             if (msg.invoiceNumber != null && msg.invoiceNumber.Length > 50)
             {
-                throw new PrireTiaWebClientValidateInputException("Povolená je maximálna veľkosť atribútu - 'invoiceNumber' = 50 znakov");
+                throw new TaxisDrvWebClientValidateInputException("Povolená je maximálna veľkosť atribútu - 'invoiceNumber' = 50 znakov");
             }
 
             if ("0".Equals(msg.paragon))
             {
                 if ("corrective".Equals(msg.receiptType) || "cashdeposit".Equals(msg.receiptType) || "withdrawal".Equals(msg.receiptType))
                 {
-                    throw new PrireTiaWebClientValidateInputException("Ak sú tržby typu 'opravný doklad', 'vklad pokladničného fondu' alebo 'výber pokladničného fondu', bod - 'receiptPaymentDocumentType' MUSÍ byť definovaný");
+                    throw new TaxisDrvWebClientValidateInputException("Ak sú tržby typu 'opravný doklad', 'vklad pokladničného fondu' alebo 'výber pokladničného fondu', bod - 'receiptPaymentDocumentType' MUSÍ byť definovaný");
                 }
             }
 
@@ -577,7 +577,7 @@ namespace PrireTia.WebClient
             {
                 if ("corrective".Equals(msg.receiptType) || "cashdeposit".Equals(msg.receiptType) || "withdrawal".Equals(msg.receiptType))
                 {
-                    throw new PrireTiaWebClientValidateInputException("Ak sú tržby typu - 'opravný doklad', 'vklad pokladničného fondu' alebo 'výber pokladničného fondu', bod 'Adresu' definovať NEMÔŽETE");
+                    throw new TaxisDrvWebClientValidateInputException("Ak sú tržby typu - 'opravný doklad', 'vklad pokladničného fondu' alebo 'výber pokladničného fondu', bod 'Adresu' definovať NEMÔŽETE");
                 }
             }
 
@@ -588,7 +588,7 @@ namespace PrireTia.WebClient
                 double nAmount = getPrice(msg.amount);
                 if (nAmount < -10000000.0 || nAmount > 10000000.0)
                 {
-                    throw new PrireTiaWebClientValidateInputException("Hodnota 'amount' " + msg.amount + " je mimo povoleného intervalu <-99999999.99, 99999999.99>");
+                    throw new TaxisDrvWebClientValidateInputException("Hodnota 'amount' " + msg.amount + " je mimo povoleného intervalu <-99999999.99, 99999999.99>");
                 }
             }
 
@@ -596,26 +596,26 @@ namespace PrireTia.WebClient
             // for it.
             if (msg.issueDateDT > DateTime.MinValue && msg.issueDateDT < new DateTime(2019, 4, 1))
             {
-                throw new PrireTiaWebClientValidateInputException("Dátum a čas začatia evidovania tržby nesmie byť skorší ako: '01.04.2019'");
+                throw new TaxisDrvWebClientValidateInputException("Dátum a čas začatia evidovania tržby nesmie byť skorší ako: '01.04.2019'");
             }
 
             if (msg.createDateDT > DateTime.MinValue && msg.createDateDT < new DateTime(2019, 4, 1))
             {
-                throw new PrireTiaWebClientValidateInputException("Dátum a čas vykonania tržby nesmie byť skorší ako: '01.04.2019'");
+                throw new TaxisDrvWebClientValidateInputException("Dátum a čas vykonania tržby nesmie byť skorší ako: '01.04.2019'");
             }
 
             // If the issue date is set and the create date is not, the create date is MinValue,
             // which is earlier, so the message is rejected.
             if (msg.createDateDT < msg.issueDateDT)
             {
-                throw new PrireTiaWebClientValidateInputException("Dátum a čas začatia evidovania 'receiptCreated' (date) NEMÔŽE byť menší ako 'receiptIssued' (date)");
+                throw new TaxisDrvWebClientValidateInputException("Dátum a čas začatia evidovania 'receiptCreated' (date) NEMÔŽE byť menší ako 'receiptIssued' (date)");
             }
 
             // Unless `JeParagon` is set, the issue date and the create date must be identical,
             // down to the tick.
             if (msg.issueDateDT != msg.createDateDT && !msg.JeParagon)
             {
-                throw new PrireTiaWebClientValidateInputException("Pri daňových dokladoch a vydaných faktúrach DOKLADOV musia byť oba bodu - 'receiptIssued' a 'receiptCreated' overovaciek rovnaké");
+                throw new TaxisDrvWebClientValidateInputException("Pri daňových dokladoch a vydaných faktúrach DOKLADOV musia byť oba bodu - 'receiptIssued' a 'receiptCreated' overovaciek rovnaké");
             }
 
             // The comparison is exact and case-sensitive. An invoice number is required for
@@ -624,14 +624,14 @@ namespace PrireTia.WebClient
             {
                 if (String.IsNullOrEmpty(msg.invoiceNumber))
                 {
-                    throw new PrireTiaWebClientValidateInputException("Ak sú tržby typu 'faktúry' bod 'invoiceNumber' definovaný MUSÍ byť");
+                    throw new TaxisDrvWebClientValidateInputException("Ak sú tržby typu 'faktúry' bod 'invoiceNumber' definovaný MUSÍ byť");
                 }
             }
             else
             {
                 if (!String.IsNullOrEmpty(msg.invoiceNumber))
                 {
-                    throw new PrireTiaWebClientValidateInputException("Ak NIE sú tržby typu 'faktúra' bod 'invoiceNumber' definovaný NEMÔŽETE");
+                    throw new TaxisDrvWebClientValidateInputException("Ak NIE sú tržby typu 'faktúra' bod 'invoiceNumber' definovaný NEMÔŽETE");
                 }
             }
 
@@ -641,12 +641,12 @@ namespace PrireTia.WebClient
             {
                 if (!String.IsNullOrEmpty(msg.TaxBaseBasic) || !String.IsNullOrEmpty(msg.TaxBaseReduced) || !String.IsNullOrEmpty(msg.TaxFreeAmount) || !String.IsNullOrEmpty(msg.BasicVatAmount) || !String.IsNullOrEmpty(msg.ReducedVatAmount))
                 {
-                    throw new PrireTiaWebClientValidateInputException("Ak sú tržby typu - 'faktúra', 'vklad pokladničného fondu' alebo 'výber pokladničného fondu', body 'Adresu' definovať nemôžete");
+                    throw new TaxisDrvWebClientValidateInputException("Ak sú tržby typu - 'faktúra', 'vklad pokladničného fondu' alebo 'výber pokladničného fondu', body 'Adresu' definovať nemôžete");
                 }
 
                 if (msg.items != null && msg.items.Count > 0)
                 {
-                    throw new PrireTiaWebClientValidateInputException("Ak sú tržby typu - 'faktúra', 'vklad pokladničného fondu' alebo 'výber pokladničného fondu', body 'Položky' definovať nemôžete");
+                    throw new TaxisDrvWebClientValidateInputException("Ak sú tržby typu - 'faktúra', 'vklad pokladničného fondu' alebo 'výber pokladničného fondu', body 'Položky' definovať nemôžete");
                 }
             }
 
@@ -656,16 +656,16 @@ namespace PrireTia.WebClient
             {
                 if (msg.items == null || msg.items.Count == 0)
                 {
-                    throw new PrireTiaWebClientValidateInputException("Ak sú tržby typu 'daňový doklad' alebo 'opravný doklad', bod - 'receiptPaymentDocumentItems' MUSÍ byť definovaný");
+                    throw new TaxisDrvWebClientValidateInputException("Ak sú tržby typu 'daňový doklad' alebo 'opravný doklad', bod - 'receiptPaymentDocumentItems' MUSÍ byť definovaný");
                 }
 
                 if (msg.HasVpItems)
                 {
                     if (msg.KItemCount == 0)
-                        throw new PrireTiaWebClientValidateInputException("Pri definícií bodu 'canceledReceiptId' musí byť 'receiptPaymentDocumentType' = 'Oprava'");
+                        throw new TaxisDrvWebClientValidateInputException("Pri definícií bodu 'canceledReceiptId' musí byť 'receiptPaymentDocumentType' = 'Oprava'");
 
                     if (msg.VpItemCount > 1)
-                        throw new PrireTiaWebClientValidateInputException("Pri definícií bodu 'canceledReceiptId' nesmie byť v Položkách bodu'receiptPaymentDocumentTypePrice' - 'denila' viac ako 1");
+                        throw new TaxisDrvWebClientValidateInputException("Pri definícií bodu 'canceledReceiptId' nesmie byť v Položkách bodu'receiptPaymentDocumentTypePrice' - 'denila' viac ako 1");
 
                     // -1 marks a rate that has not been seen yet. `vatR4` tracks the matching VP
                     // items and `vatR5` the S and Z items. All of them must share one
@@ -679,12 +679,12 @@ namespace PrireTia.WebClient
                         {
                             // A VP item is compared only when the rate check passes for it. Other
                             // VP items do not take part in the comparison.
-                            if (PrireTiaPovoleneSadzbyDPH.JeValidnaSadzaPreUroven(msg.createDateDT, ReceiptItem.NumericUnitPrice, PrireTiaPovoleneSadzbyDPH.GetUrovenS(msg.createDateDT, ReceiptItem.NumericUnitPrice), ResourceDecoder.Lookup(1840691947), false))
+                            if (TaxisDrvPovoleneSadzbyDPH.JeValidnaSadzaPreUroven(msg.createDateDT, ReceiptItem.NumericUnitPrice, TaxisDrvPovoleneSadzbyDPH.GetUrovenS(msg.createDateDT, ReceiptItem.NumericUnitPrice), ResourceDecoder.Lookup(1840691947), false))
                             {
                                 if (vatR4 == -1) vatR4 = ReceiptItem.NumericUnitPrice;
 
                                 if (vatR5 != -1 && vatR4 != vatR5)
-                                    throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840708407));
+                                    throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840708407));
                             }
                         }
                         else if (ReceiptItem.ItemKind == ReceiptItemType.S)
@@ -695,24 +695,24 @@ namespace PrireTia.WebClient
                             if (vatR5 == -1) vatR5 = ReceiptItem.NumericUnitPrice;
 
                             if (vatR5 != ReceiptItem.NumericUnitPrice)
-                                throw new PrireTiaWebClientValidateInputException("Ak sú tržby typu 'Opravný doklad', 'ciastkové stornovanie' bodu 'receiptPaymentDocumentTypePrice' MÚ musia byť rovnaké");
+                                throw new TaxisDrvWebClientValidateInputException("Ak sú tržby typu 'Opravný doklad', 'ciastkové stornovanie' bodu 'receiptPaymentDocumentTypePrice' MÚ musia byť rovnaké");
 
                             if (vatR4 != -1 && vatR4 != vatR5)
-                                throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840708407));
+                                throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840708407));
                         }
                         else if (ReceiptItem.ItemKind == ReceiptItemType.Z)
                         {
                             if (vatR5 == -1) vatR5 = ReceiptItem.NumericUnitPrice;
 
                             if (vatR5 != ReceiptItem.NumericUnitPrice)
-                                throw new PrireTiaWebClientValidateInputException("Ak sú tržby typu 'Opravný doklad', 'ciastkové stornovanie' bodu 'receiptPaymentDocumentTypePrice' MÚ musia byť rovnaké");
+                                throw new TaxisDrvWebClientValidateInputException("Ak sú tržby typu 'Opravný doklad', 'ciastkové stornovanie' bodu 'receiptPaymentDocumentTypePrice' MÚ musia byť rovnaké");
 
                             if (vatR4 != -1 && vatR4 != vatR5)
-                                throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840708407));
+                                throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840708407));
                         }
                         else
                         {
-                            throw new PrireTiaWebClientValidateInputException("Nedefinovaný typ položky " + ReceiptItem.itemType);
+                            throw new TaxisDrvWebClientValidateInputException("Nedefinovaný typ položky " + ReceiptItem.itemType);
                         }
                     }
                 }
@@ -722,14 +722,14 @@ namespace PrireTia.WebClient
                 if (msg.HasOzItems)
                 {
                     if (msg.KItemCount == 0)
-                        throw new PrireTiaWebClientValidateInputException("Pri definícií bodu 'canceledReceiptId' musí byť 'receiptPaymentDocumentType' = 'Oprava'");
+                        throw new TaxisDrvWebClientValidateInputException("Pri definícií bodu 'canceledReceiptId' musí byť 'receiptPaymentDocumentType' = 'Oprava'");
 
                     bool taxCategoryOZ = false;
                     foreach (ReceiptItem ReceiptItem in msg.items)
                     {
                         if (ReceiptItem.ItemKind == ReceiptItemType.OZ && ReceiptItem.NumericUnitPrice != 0)
                         {
-                            if (PrireTiaPovoleneSadzbyDPH.JeValidnaSadzaPreUroven(msg.createDateDT, ReceiptItem.NumericUnitPrice, PrireTiaPovoleneSadzbyDPH.GetUrovenS(msg.createDateDT, ReceiptItem.NumericUnitPrice), ResourceDecoder.Lookup(1840691947), false))
+                            if (TaxisDrvPovoleneSadzbyDPH.JeValidnaSadzaPreUroven(msg.createDateDT, ReceiptItem.NumericUnitPrice, TaxisDrvPovoleneSadzbyDPH.GetUrovenS(msg.createDateDT, ReceiptItem.NumericUnitPrice), ResourceDecoder.Lookup(1840691947), false))
                             {
                                 taxCategoryOZ = false;
                                 foreach (ReceiptItem ReceiptItemS in msg.items)
@@ -742,7 +742,7 @@ namespace PrireTia.WebClient
                                 }
 
                                 if (taxCategoryOZ == false)
-                                    throw new PrireTiaWebClientValidateInputException("Pri definícií bodu 'canceledReceiptId' musí byť v Položkách bodu 'receiptPaymentDocumentTypePrice' aspoň jedna položka per 'VP' a v zozname musí byť 'vs' (vat rate) jej odpovediaca 'S'");
+                                    throw new TaxisDrvWebClientValidateInputException("Pri definícií bodu 'canceledReceiptId' musí byť v Položkách bodu 'receiptPaymentDocumentTypePrice' aspoň jedna položka per 'VP' a v zozname musí byť 'vs' (vat rate) jej odpovediaca 'S'");
                             }
                         }
                     }
@@ -756,19 +756,19 @@ namespace PrireTia.WebClient
 
                 foreach (ReceiptItem ReceiptItem in msg.items)
                 {
-                    PrireTiaPovoleneSadzbyDPH.JeValidnaSadzaPreUroven(msg.createDateDT, ReceiptItem.NumericUnitPrice, ReceiptItem.vatLevel, ReceiptItem.ItemKind.ToString());
+                    TaxisDrvPovoleneSadzbyDPH.JeValidnaSadzaPreUroven(msg.createDateDT, ReceiptItem.NumericUnitPrice, ReceiptItem.vatLevel, ReceiptItem.ItemKind.ToString());
 
                     if (!string.IsNullOrEmpty(ReceiptItem.specialRegulation))
                     {
                         if (!string.IsNullOrEmpty(ReceiptItem.vatRate) && ReceiptItem.vatRate[0] != '0')
-                            throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840709130) + ReceiptItem.vatRate[0] + ")");
+                            throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840709130) + ReceiptItem.vatRate[0] + ")");
                     }
 
                     if (!String.IsNullOrEmpty(ReceiptItem.sellerId) || !String.IsNullOrEmpty(ReceiptItem.sellerIdType))
                     {
                         if (String.IsNullOrEmpty(ReceiptItem.sellerId) || String.IsNullOrEmpty(ReceiptItem.sellerIdType))
                         {
-                            throw new PrireTiaWebClientValidateInputException("V prípade pôvodu tržby z eKasa Klienta, pre položku tržby 'SZ', MUSÍ byť definované oba atribúty 'sellerIdentification' a 'sellerIdentificationType'");
+                            throw new TaxisDrvWebClientValidateInputException("V prípade pôvodu tržby z eKasa Klienta, pre položku tržby 'SZ', MUSÍ byť definované oba atribúty 'sellerIdentification' a 'sellerIdentificationType'");
                         }
                     }
 
@@ -779,15 +779,15 @@ namespace PrireTia.WebClient
                         // passes.
                         if (getQuantity(ReceiptItem.NumericPrice) < 0)
                         {
-                            throw new PrireTiaWebClientValidateInputException("Pre typ položky 'S' bod 'receiptPaymentDocumentTypePrice' MUSÍ byť >'0' ");
+                            throw new TaxisDrvWebClientValidateInputException("Pre typ položky 'S' bod 'receiptPaymentDocumentTypePrice' MUSÍ byť >'0' ");
                         }
                         if (!String.IsNullOrEmpty(ReceiptItem.referenceReceiptId))
                         {
-                            throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840709550));
+                            throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840709550));
                         }
                         if (!String.IsNullOrEmpty(ReceiptItem.voucherNumber))
                         {
-                            throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840708773));
+                            throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840708773));
                         }
 
                         if (!itemsTOTALexcludingVAT.ContainsKey(ReceiptItem.NumericUnitPrice))
@@ -799,15 +799,15 @@ namespace PrireTia.WebClient
                     {
                         if (getQuantity(ReceiptItem.NumericPrice) > 0)
                         {
-                            throw new PrireTiaWebClientValidateInputException("Pre typ položky 'Z' bod 'receiptPaymentDocumentTypePrice' MUSÍ byť <'0') ");
+                            throw new TaxisDrvWebClientValidateInputException("Pre typ položky 'Z' bod 'receiptPaymentDocumentTypePrice' MUSÍ byť <'0') ");
                         }
                         if (!String.IsNullOrEmpty(ReceiptItem.referenceReceiptId))
                         {
-                            throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840709550));
+                            throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840709550));
                         }
                         if (!String.IsNullOrEmpty(ReceiptItem.voucherNumber))
                         {
-                            throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840708773));
+                            throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840708773));
                         }
                         // Set by any Z item. It turns on the per-rate totals check after the loop.
                         zeroAmountItem = true;
@@ -821,77 +821,77 @@ namespace PrireTia.WebClient
                     {
                         if (getQuantity(ReceiptItem.NumericPrice) > 0)
                         {
-                            throw new PrireTiaWebClientValidateInputException("Pre typ položky 'OZ' bod 'receiptPaymentDocumentTypePrice' MUSÍ byť <'0') ");
+                            throw new TaxisDrvWebClientValidateInputException("Pre typ položky 'OZ' bod 'receiptPaymentDocumentTypePrice' MUSÍ byť <'0') ");
                         }
                         if (!String.IsNullOrEmpty(ReceiptItem.referenceReceiptId))
                         {
-                            throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840709550));
+                            throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840709550));
                         }
                         if (!String.IsNullOrEmpty(ReceiptItem.voucherNumber))
                         {
-                            throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840708773));
+                            throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840708773));
                         }
                     }
                     else if (itemType == ResourceDecoder.Lookup(1840687816))
                     {
                         if (getQuantity(ReceiptItem.NumericPrice) > 0)
                         {
-                            throw new PrireTiaWebClientValidateInputException("Pre typ položky 'PD' bod 'receiptPaymentDocumentTypePrice' MUSÍ byť <'0' ");
+                            throw new TaxisDrvWebClientValidateInputException("Pre typ položky 'PD' bod 'receiptPaymentDocumentTypePrice' MUSÍ byť <'0' ");
                         }
                         if (String.IsNullOrEmpty(ReceiptItem.referenceReceiptId))
                         {
-                            throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840702175));
+                            throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840702175));
                         }
                         if (!String.IsNullOrEmpty(ReceiptItem.voucherNumber))
                         {
-                            throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840708773));
+                            throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840708773));
                         }
                     }
                     else if (itemType == ResourceDecoder.Lookup(1840691897))
                     {
                         if (String.IsNullOrEmpty(ReceiptItem.referenceReceiptId))
                         {
-                            throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840702175));
+                            throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840702175));
                         }
                         if (!String.IsNullOrEmpty(ReceiptItem.voucherNumber))
                         {
-                            throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840708773));
+                            throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840708773));
                         }
                     }
                     else if (itemType == ResourceDecoder.Lookup(1840687933))
                     {
                         if (!String.IsNullOrEmpty(ReceiptItem.referenceReceiptId))
                         {
-                            throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840709550));
+                            throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840709550));
                         }
                         if (!String.IsNullOrEmpty(ReceiptItem.voucherNumber))
                         {
-                            throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840708773));
+                            throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840708773));
                         }
                     }
                     else if (itemType == ResourceDecoder.Lookup(1840687892))
                     {
                         if (!String.IsNullOrEmpty(ReceiptItem.referenceReceiptId))
                         {
-                            throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840709550));
+                            throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840709550));
                         }
                         if (String.IsNullOrEmpty(ReceiptItem.voucherNumber))
                         {
-                            throw new PrireTiaWebClientValidateInputException(ResourceDecoder.Lookup(1840702404));
+                            throw new TaxisDrvWebClientValidateInputException(ResourceDecoder.Lookup(1840702404));
                         }
                     }
                     else
                     {
-                        throw new PrireTiaWebClientValidateInputException("Nedefinovaný typ položky '" + ReceiptItem.itemType + "'");
+                        throw new TaxisDrvWebClientValidateInputException("Nedefinovaný typ položky '" + ReceiptItem.itemType + "'");
                     }
 
                     // These message-level checks depend only on `msg`, yet they run once for each
                     // item. With a single item the result is the same.
-                    if (msg.createDateDT < PrireTiaPovoleneSadzbyDPH.DphChangeDate)
+                    if (msg.createDateDT < TaxisDrvPovoleneSadzbyDPH.DphChangeDate)
                     {
                         if (String.IsNullOrEmpty(msg.TaxFreeAmount) || ((String.IsNullOrEmpty(msg.TaxBaseBasic) && String.IsNullOrEmpty(msg.BasicVatAmount)) || (String.IsNullOrEmpty(msg.TaxBaseReduced) || String.IsNullOrEmpty(msg.ReducedVatAmount))))
                         {
-                            throw new PrireTiaWebClientValidateInputException("Body tené a dátum tržby < ako 01.01.2019, body 'ciastoka', 'Adresa', 'LokalizaciaInaForma' MUSIA byť definované");
+                            throw new TaxisDrvWebClientValidateInputException("Body tené a dátum tržby < ako 01.01.2019, body 'ciastoka', 'Adresa', 'LokalizaciaInaForma' MUSIA byť definované");
                         }
                     }
 
@@ -901,7 +901,7 @@ namespace PrireTia.WebClient
                     {
                         if (String.IsNullOrEmpty(msg.TaxBaseBasic) || String.IsNullOrEmpty(msg.BasicVatAmount))
                         {
-                            throw new PrireTiaWebClientValidateInputException("Body 'receiptData' a 'invoicePaymentAdditionalData' MUSIA byť definované");
+                            throw new TaxisDrvWebClientValidateInputException("Body 'receiptData' a 'invoicePaymentAdditionalData' MUSIA byť definované");
                         }
                     }
 
@@ -909,31 +909,31 @@ namespace PrireTia.WebClient
                     {
                         if (String.IsNullOrEmpty(msg.TaxBaseReduced) || String.IsNullOrEmpty(msg.ReducedVatAmount))
                         {
-                            throw new PrireTiaWebClientValidateInputException("Body 'Adresa popisny' a 'LokalizaciaInaForma' MUSIA byť definované");
+                            throw new TaxisDrvWebClientValidateInputException("Body 'Adresa popisny' a 'LokalizaciaInaForma' MUSIA byť definované");
                         }
                     }
 
                     if (ReceiptItem.NumericPrice < -10000000.0 || ReceiptItem.NumericPrice > 10000000.0)
                     {
-                        throw new PrireTiaWebClientValidateInputException("Hodnota 'receiptPaymentDocumentTypePrice' " + ReceiptItem.price + " je mimo povoleného intervalu <-99999999.99, 99999999.99>");
+                        throw new TaxisDrvWebClientValidateInputException("Hodnota 'receiptPaymentDocumentTypePrice' " + ReceiptItem.price + " je mimo povoleného intervalu <-99999999.99, 99999999.99>");
                     }
 
                     // `name.Length` is read only after this null check, so the length test cannot
                     // throw.
                     if (ReceiptItem.name == null || ReceiptItem.name == String.Empty)
                     {
-                        throw new PrireTiaWebClientValidateInputException("Zadajte obchodný názov položky/služby");
+                        throw new TaxisDrvWebClientValidateInputException("Zadajte obchodný názov položky/služby");
                     }
 
                     if (ReceiptItem.name.Length > 255)
                     {
-                        throw new PrireTiaWebClientValidateInputException("Povolená je maximálna veľkosť atribútu obchodného názvu položky/služby 'name' = 255 znakov");
+                        throw new TaxisDrvWebClientValidateInputException("Povolená je maximálna veľkosť atribútu obchodného názvu položky/služby 'name' = 255 znakov");
                     }
                     // A quantity of zero is allowed. The check rejects negative quantities and
                     // quantities above 10000000.
                     if (ReceiptItem.NumericQuantity < 0 || ReceiptItem.NumericQuantity > 10000000.0)
                     {
-                        throw new PrireTiaWebClientValidateInputException("Hodnota 'receiptPaymentDocumentTypeQuantity' " + ReceiptItem.quantity + " je mimo povoleného intervalu <0, 99999999.99>");
+                        throw new TaxisDrvWebClientValidateInputException("Hodnota 'receiptPaymentDocumentTypeQuantity' " + ReceiptItem.quantity + " je mimo povoleného intervalu <0, 99999999.99>");
                     }
                 }
 
@@ -947,7 +947,7 @@ namespace PrireTia.WebClient
                     foreach (double rate in itemsTOTALexcludingVAT.Keys)
                     {
                         if (Math.Round(Math.Abs(itemsTOTALexcludingVAT[rate].Upper), 2) > Math.Round(itemsTOTALexcludingVAT[rate].Lower, 2))
-                            throw new PrireTiaWebClientValidateInputException("Sú-li v opravovanom dokumente obsiahnuté položky typu 'Prispievky na povinné poistenie a príspevky EKS', reštituovaný doklad MUSÍ obsahovať zároveň položku typu 'Služba' pre rovnakú daňovu sadzbu DPH, pre daňové sadzby '" + rate.ToString() + "' aktuálne neplatí\n");
+                            throw new TaxisDrvWebClientValidateInputException("Sú-li v opravovanom dokumente obsiahnuté položky typu 'Prispievky na povinné poistenie a príspevky EKS', reštituovaný doklad MUSÍ obsahovať zároveň položku typu 'Služba' pre rovnakú daňovu sadzbu DPH, pre daňové sadzby '" + rate.ToString() + "' aktuálne neplatí\n");
                     }
                 }
             }

@@ -1,7 +1,7 @@
 using System;
 using System.Globalization;
 
-namespace PrireTia.WebClient
+namespace TaxisDrv.WebClient
 {
     /// <summary>
     /// Provides utilities for transforming of data.

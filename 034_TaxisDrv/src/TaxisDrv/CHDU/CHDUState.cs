@@ -1,6 +1,6 @@
 namespace TaxisDrv.CHDU
 {
-	using TaxisDrv.Common;
+	using global::TaxisDrv.Common;
 	using System;
 	public class CHDUState
 	{

@@ -4,7 +4,6 @@ namespace TaxisDrv.CHDU
     /// Přepíná stav exportování při exportu.
     /// </summary>
     /// <param name="args"></param>
-    public delegate void ChangeExportingChduState(ChduExportData args);
 
     /// <summary>
     /// Every field starts at its default: null file name and filter, no callback, StartChdu false,

@@ -10,7 +10,7 @@ namespace TaxisDrv.CHDU
     /// Reads and writes one XML settings file, loaded lazily on first access and cached; every
     /// change that succeeds is saved straight back to the same path.
     /// </summary>
-    public class ConfigFile
+    public partial class ConfigFile
     {
         public ConfigFile(string fileName)
             : this(fileName, false)

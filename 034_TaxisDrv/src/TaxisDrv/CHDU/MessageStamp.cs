@@ -545,14 +545,14 @@ namespace TaxisDrv.CHDU
         {
             switch (ReceiptType)
             {
-                case TaxisDrv.Helper.ReceiptType.Vklad: return EReceiptType.Vklad;
-                case TaxisDrv.Helper.ReceiptType.Vyber: return EReceiptType.Vyber;
-                case TaxisDrv.Helper.ReceiptType.Pokladnica: return EReceiptType.PokladnicnyDoklad;
-                case TaxisDrv.Helper.ReceiptType.NeplatnyDoklad: return EReceiptType.NeplatnyDoklad;
-                case TaxisDrv.Helper.ReceiptType.UhradaFaktury: return EReceiptType.UhradaFaktury;
-                case TaxisDrv.Helper.ReceiptType.Poloha: return EReceiptType.Poloha;
-                case TaxisDrv.Helper.ReceiptType.OpravaCelkovejSumy: return EReceiptType.OpravaCelkovejSumy;
-                case TaxisDrv.Helper.ReceiptType.ZamenaPlatidla: return EReceiptType.ZamenaPlatidla;
+                case global::TaxisDrv.Helper.ReceiptType.Vklad: return EReceiptType.Vklad;
+                case global::TaxisDrv.Helper.ReceiptType.Vyber: return EReceiptType.Vyber;
+                case global::TaxisDrv.Helper.ReceiptType.Pokladnica: return EReceiptType.PokladnicnyDoklad;
+                case global::TaxisDrv.Helper.ReceiptType.NeplatnyDoklad: return EReceiptType.NeplatnyDoklad;
+                case global::TaxisDrv.Helper.ReceiptType.UhradaFaktury: return EReceiptType.UhradaFaktury;
+                case global::TaxisDrv.Helper.ReceiptType.Poloha: return EReceiptType.Poloha;
+                case global::TaxisDrv.Helper.ReceiptType.OpravaCelkovejSumy: return EReceiptType.OpravaCelkovejSumy;
+                case global::TaxisDrv.Helper.ReceiptType.ZamenaPlatidla: return EReceiptType.ZamenaPlatidla;
                 default:
                     return EReceiptType.Nedefinovany;
             }
@@ -570,28 +570,28 @@ namespace TaxisDrv.CHDU
                     ReceiptType = String.Empty;
                     break;
                 case EReceiptType.Vklad:
-                    ReceiptType = TaxisDrv.Helper.ReceiptType.Vklad;
+                    ReceiptType = global::TaxisDrv.Helper.ReceiptType.Vklad;
                     break;
                 case EReceiptType.Vyber:
-                    ReceiptType = TaxisDrv.Helper.ReceiptType.Vyber;
+                    ReceiptType = global::TaxisDrv.Helper.ReceiptType.Vyber;
                     break;
                 case EReceiptType.PokladnicnyDoklad:
-                    ReceiptType = TaxisDrv.Helper.ReceiptType.Pokladnica;
+                    ReceiptType = global::TaxisDrv.Helper.ReceiptType.Pokladnica;
                     break;
                 case EReceiptType.UhradaFaktury:
-                    ReceiptType = TaxisDrv.Helper.ReceiptType.UhradaFaktury;
+                    ReceiptType = global::TaxisDrv.Helper.ReceiptType.UhradaFaktury;
                     break;
                 case EReceiptType.Poloha:
-                    ReceiptType = TaxisDrv.Helper.ReceiptType.Poloha;
+                    ReceiptType = global::TaxisDrv.Helper.ReceiptType.Poloha;
                     break;
                 case EReceiptType.NeplatnyDoklad:
-                    ReceiptType = TaxisDrv.Helper.ReceiptType.NeplatnyDoklad;
+                    ReceiptType = global::TaxisDrv.Helper.ReceiptType.NeplatnyDoklad;
                     break;
                 case EReceiptType.OpravaCelkovejSumy:
-                    ReceiptType = TaxisDrv.Helper.ReceiptType.OpravaCelkovejSumy;
+                    ReceiptType = global::TaxisDrv.Helper.ReceiptType.OpravaCelkovejSumy;
                     break;
                 case EReceiptType.ZamenaPlatidla:
-                    ReceiptType = TaxisDrv.Helper.ReceiptType.ZamenaPlatidla;
+                    ReceiptType = global::TaxisDrv.Helper.ReceiptType.ZamenaPlatidla;
                     break;
                 default:
                     ReceiptType = String.Empty;

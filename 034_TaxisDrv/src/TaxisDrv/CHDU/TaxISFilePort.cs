@@ -9,7 +9,7 @@ namespace TaxisDrv.CHDU
     using System.Linq;
     using System.Text;
     using Contracts;
-    using TaxisDrv.Common;
+    using global::TaxisDrv.Common;
     using System.IO.Ports;
     
     /// <summary>
@@ -388,7 +388,7 @@ namespace TaxisDrv.CHDU
                     // existing file then always passes this check.
                     var sn = this.SerialNumber.HasValue ? this.SerialNumber.Value : GetSerialNumber();
                     if (sn != GetSerialNumber())
-                        throw new TaxIS.TaxisDrvException(4015, "Port v zariadenie nepatria!");
+                        throw new TaxisDrvException(4015, "Port v zariadenie nepatria!");
                 }
             }
             catch (Exception ex)

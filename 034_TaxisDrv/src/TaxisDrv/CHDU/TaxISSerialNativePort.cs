@@ -300,8 +300,8 @@ namespace TaxisDrv.CHDU
             // Only DTR/RTS control and the baud rate are changed; DataBits, Parity, StopBits and
             // RtsEnable stay at whatever the driver already holds.
             GetCommState(this.hComm, ref this.dcb);
-            this.dcb.SetFlags(DtrControlMode.Disable);
-            this.dcb.SetFlags(RtsControlMode.Disable);
+            this.dcb.SetStopBitsState(DtrControlMode.Disable);
+            this.dcb.SetParityState(RtsControlMode.Disable);
             this.dcb.BaudRate = (uint)this.BaudRate;
             SetCommState(this.hComm, ref this.dcb);
 
@@ -412,10 +412,10 @@ namespace TaxisDrv.CHDU
                 {
                     if (!this.IsOpen)
                     {
-                        throw new TaxIS.TaxisDrvException(4001, "Port nie je otvoreny!");
+                        throw new TaxisDrvException(4001, "Port nie je otvoreny!");
                     }
                 }
-                catch (TaxIS.TaxisDrvException)
+                catch (TaxisDrvException)
                 {
                     throw;
                 }

@@ -10,7 +10,7 @@ namespace TaxisDrv.Common
     /// Rate tables by period. The period key chooses the list; within a list, the first item that
     /// matches wins.
     /// </summary>
-    public static class TaxisDrvPovoleneSadzbyDPH
+    public static partial class TaxisDrvPovoleneSadzbyDPH
     {
         public const string DO_2025 = "DO_2025";
         public const string OD_2025 = "OD_2025";

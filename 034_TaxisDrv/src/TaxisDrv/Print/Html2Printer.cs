@@ -97,8 +97,8 @@ namespace TaxisDrv.Print
                                                         {
                                                             Density = printSettings.QRCodePrintDensity,
                                                         };
-                                                        byte[] bytes = ImagePrint.GetLogoBytes(image, imagePrintSettings);
-                                                        ms.Write(bytes, 0, bytes.Length);
+                                                        byte[] logoBytes = ImagePrint.GetLogoBytes(image, imagePrintSettings);
+                                                        ms.Write(logoBytes, 0, logoBytes.Length);
                                                     }
                                                 }
                                                 else

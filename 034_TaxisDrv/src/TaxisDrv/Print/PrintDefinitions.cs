@@ -13,7 +13,7 @@ namespace TaxisDrv.Print
     /// All loaded templates keyed by Type, plus the shared sections (.STS) that templates can refer
     /// to while parsing.
     /// </summary>
-    public class PrintDefinitions : Dictionary<string, PrintDefinition>
+    public partial class PrintDefinitions : Dictionary<string, PrintDefinition>
     {
         #region Members
         private SerializableDictionary checksums;

@@ -13,7 +13,7 @@ namespace TaxisDrv.Print
     /// Print settings.
     /// This class encapsulates all the print definitions read from a settings file.
     /// </summary>
-    public class PrintSettings
+    public partial class PrintSettings
     {
 		static DataTable ms_dtInvoices = new DataTable();
 		
@@ -1058,7 +1058,8 @@ namespace TaxisDrv.Print
             Bixolon,
             E802,
             Zebra,
-            Nippon
+            Nippon,
+            Star
         }
 
         /// <summary>

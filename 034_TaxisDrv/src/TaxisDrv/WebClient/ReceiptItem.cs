@@ -16,7 +16,7 @@ namespace TaxisDrv.WebClient
     /// vatRate
     /// ...specialRegulation
     /// </summary>
-    public class ReceiptItem
+    public partial class ReceiptItem
     {
         private static Dictionary<string, int> paramIndexes;
 

@@ -11,7 +11,7 @@ using System.Xml.Serialization;
 namespace TaxisDrv.WebClient
 {
     [XmlRoot(ElementName = "AuthData", Namespace = "http://financnasprava.sk/ekasa/udaje/schema/v2")]
-    public class TaxisDrvKeyStore
+    public partial class TaxisDrvKeyStore
     {
         private RSA rsaProvider;
 
