@@ -14,11 +14,11 @@ namespace TaxisDrvAPI
         /// <summary>
         /// Converts the driver record's From and To indexes to 1-based payment indexes.
         /// </summary>
-        internal CorrectPayment(PaymentTransRecord r)
+        internal CorrectPayment(ZamenaPlatidlaTaxis r)
         {
-            this.From = (int)r.FromIndexBase1();
-            this.To = (int)r.ToIndexBase1();
-            this.Amount = r.GetAmount();
+            this.From = (int)r.ZobratZ;
+            this.To = (int)r.VlozitDo;
+            this.Amount = r.Hodnota;
             this.Message = r.Message;
         }
 

@@ -14,9 +14,9 @@ namespace TaxisDrvAPI
         /// <summary>
         /// Copies a correction of the receipt's cashier number from the driver record.
         /// </summary>
-        internal CorrectReceiptId(ReceiptRegCashierNumTransRecord r)
+        internal CorrectReceiptId(o r)
         {
-            this.ReceiptId = r.GetReceiptRegCashierNum();
+            this.ReceiptId = r.dk();
             this.Message = r.Message;
         }
  

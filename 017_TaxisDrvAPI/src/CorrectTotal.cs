@@ -15,13 +15,13 @@ namespace TaxisDrvAPI
         /// Copies the corrected totals for the five payment methods. P1 is serialized as "Amount"
         /// without a suffix, and P2 to P5 use a numeric suffix.
         /// </summary>
-        internal CorrectTotal(TotalAmountsTransRecord r)
+        internal CorrectTotal(TotalCorrectionMessage r)
         {
-            this.Amount_P1 = r.GetAmount_P1();
-            this.Amount_P2 = r.GetAmount_P2();
-            this.Amount_P3 = r.GetAmount_P3();
-            this.Amount_P4 = r.GetAmount_P4();
-            this.Amount_P5 = r.GetAmount_P5();
+            this.Amount_P1 = r.GetAmount1();
+            this.Amount_P2 = r.GetAmount2();
+            this.Amount_P3 = r.GetAmount3();
+            this.Amount_P4 = r.GetAmount4();
+            this.Amount_P5 = r.GetAmount5();
             this.Message = r.Message;
         }
 

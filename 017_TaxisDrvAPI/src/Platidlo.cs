@@ -2,7 +2,7 @@ using System;
 using System.Xml.Serialization;
 using TaxisDrv;
 using TaxisDrv.Common;
-using TaxisDrv.Print.PrintSettings;
+using static TaxisDrv.Print.PrintSettings;
 using TaxisDrv.WebClient;
 
 namespace TaxisDrvAPI

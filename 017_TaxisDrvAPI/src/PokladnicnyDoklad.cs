@@ -7,7 +7,7 @@ using System.Xml;
 using System.Xml.Serialization;
 using TaxisDrv;
 using TaxisDrv.Common;
-using TaxisDrv.Print.PrintSettings;
+using static TaxisDrv.Print.PrintSettings;
 using TaxisDrv.WebClient;
 
 namespace TaxisDrvAPI

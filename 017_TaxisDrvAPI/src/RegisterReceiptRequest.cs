@@ -12,7 +12,7 @@ namespace TaxisDrvAPI
 	/// Request that registers one receipt. Validate must run before DajPartXml, because Validate
 	/// supplies the default payment that the XML then writes.
 	/// </summary>
-	public class RegisterReceiptRequest : IRestApiParams
+	public partial class RegisterReceiptRequest : IRestApiParams
 	{
 		#region Pripomienkove Konstanty
 		/// <summary>

@@ -6,7 +6,7 @@ namespace TaxisDrvAPI
 	/// <summary>
 	/// Maps each configuration type to one file path.
 	/// </summary>
-	public class TaxisConfigurationFiles
+	public partial class TaxisConfigurationFiles
 	{		
 		public TaxisConfigurationFiles()
 		{

@@ -11,7 +11,7 @@ using Newtonsoft.Json;
 using System.Diagnostics;
 using Newtonsoft.Json.Linq;
 using System.Management;
-using Talterix.BosConnector;
+using static Talterix.BosConnector;
 
 namespace TaxisDrvAPI
 {

@@ -188,6 +188,7 @@ namespace TaxisDrvAPI
         UNKNOWN,
     }
 
+#if KOPIA_CHDUSTATUS // repeat of ChduStatus in ChduInfoStatus.cs, which is the copy built
     /// <summary>
     /// Stav chdu
     /// </summary>
@@ -204,6 +205,7 @@ namespace TaxisDrvAPI
         PouzivaneTaxIS,
         ZablokovaneTaxIS,
     }
+#endif
 
     /// <summary>
     /// Mód automatického pripojenia chdu
@@ -257,6 +259,11 @@ namespace TaxisDrvAPI
         /// </summary>
         V1_3 = 1,
         V2_0 = 2,
+        PayMe1_3 = V1_3,
+        PayMe1as1p3 = V1_3,
+        PayMe2_0 = V2_0,
+        PayMe2a0 = V2_0,
+        Payme2 = V2_0,
     }
 
     /// <summary>
@@ -367,6 +374,12 @@ namespace TaxisDrvAPI
         Z,
         OZ,
         VP,
+        PredajSluzby = K,
+        VratenieObalu = VO,
+        Storno = O,
+        Sleva = Z,
+        Zaloha = OZ,
+        UplatnenieGastro_Stravny_listok = VP,
     }
 
     /// <summary>
@@ -464,6 +477,19 @@ namespace TaxisDrvAPI
         HTML = 1,
         Tlacit = 2,
         TlacAjHTML = 3,
+        TlacNie = Nie,
+        netlacit = Nie,
+        Ziadny = Nie,
+        API_BezTlace = Nie,
+        Vytlacit = Tlacit,
+        API_TlacTlaciaren = Tlacit,
+        ZobrazitNaObrazovke = HTML,
+        API_TlacHTML = HTML,
+        ZobrazitNaObrazovkeAAjVytlacit = TlacAjHTML,
+        Check_Bottom_Table = 4,
+        Store_Table = 8,
+        Hama = 16,
+        BasaAutodrvAPI = 32,
     }
 
     /// <summary>
@@ -486,6 +512,7 @@ namespace TaxisDrvAPI
         NIE_JE,
         DIC,
         IC_DPH,
+        INE,
     }
 
     /// <summary>
@@ -540,6 +567,11 @@ namespace TaxisDrvAPI
         P3 = 3,
         P4 = 4,
         P5 = 5,
+        Hotovost = P1,
+        Karta = P2,
+        Poukazka = P3,
+        Kupon = P4,
+        GastroListok = P5,
     }
 
     /// <summary>
@@ -632,12 +664,18 @@ namespace TaxisDrvAPI
         D2,
         OBAL,
         INE_MIMO_DPH,
+        Zakladna = H,
+        Znizena1 = D1,
+        Znizena2 = D2,
+        Len_zakladna = B,
+        Obal = OBAL,
+        Ine_mimo_DPH = INE_MIMO_DPH,
     }
 
     /// <summary>
     /// Konfiguračné súbory
     /// </summary>
-    public class TaxisConfigurationFiles
+    public partial class TaxisConfigurationFiles
     {
     }
 }

@@ -99,7 +99,7 @@ private Talterix.BosConnector.BosSetDataResponse SendWatchDog(m messageType, dou
             }
             TraceInfo("WatchDog - posielam overovaciu správu");
             try {
-                Talterix.BosConnector.BosSetDataResponse response = TaxisSite.akf(GetWatchDogMode(), this, taxisDriver.GetChduStoredInfo(), messageType, amount, text);
+                Talterix.BosConnector.BosSetDataResponse response = TaxisSite.ReportVychodzi(GetWatchDogMode(), this, taxisDriver.GetChduStoredInfo(), messageType, amount, text);
                 watchDogLastSend = System.DateTime.Now;
                 UserMessage = response.GetValue("BOSUserMessage");
                 return response;
@@ -387,7 +387,7 @@ private TaxisDrvAPIInitResult InitializeCore(TaxisDrvAPISettings settings) {
                     TaxisSite.WatchDogSvcSettings = settings.WatchDogSvcSettings;
                     try {
                         if (GetWatchDogMode() != TaxisDrvAPIWatchDogMode.Off) {
-                            Talterix.BosConnector.BosSetDataResponse resWatchDog = TaxisSite.akf(this.GetWatchDogMode(), this, taxisDriver.GetChduStoredInfo(), m.Info, 0, string.Empty);
+                            Talterix.BosConnector.BosSetDataResponse resWatchDog = TaxisSite.ReportVychodzi(this.GetWatchDogMode(), this, taxisDriver.GetChduStoredInfo(), m.Info, 0, string.Empty);
                             if ((resWatchDog != null) && (resWatchDog.StateCode > 0)) {
                                 initResult.AddWarning(TaxisDrvWarningCode.BadLocalDateTime, "WatchDog Code:" + resWatchDog.StateCode + ": " + resWatchDog.Message);
                             }
@@ -568,7 +568,7 @@ private SaveConfigStatus SaveConfigFiles(TaxisDrv.CHDU.EConfigType configType, s
                     }
                 }
             }
-            Talterix.BosConnector.BosSetDataResponse resp = TaxisSite.akf(st.RegisterKey, st.ChduId, (int)realConfigType, paramRest, paramWeb, paramPos, paramKasa);
+            Talterix.BosConnector.BosSetDataResponse resp = TaxisSite.SendCHDUData(st.RegisterKey, st.ChduId, (int)realConfigType, paramRest, paramWeb, paramPos, paramKasa);
             DateTime dat = DateTime.MinValue;
             string sDat = resp.GetValue("SaveDateUTC");
             // An unparsable date falls back to DateTime.MinValue instead of throwing.

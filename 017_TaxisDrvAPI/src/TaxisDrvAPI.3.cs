@@ -154,7 +154,7 @@ namespace TaxisDrvAPI
                 };
 
 
-				Retour = TlacTextu(print, false);
+				Retour = xr(print, false);
 			}
 			finally
 			{
@@ -189,7 +189,7 @@ namespace TaxisDrvAPI
 		/// Vrati informaciu o licencii z web stranky
 		/// </summary>
 		/// <returns></returns>
-		private TaxisDrvAPI.TaxisDrvAPILicInfo InfoOLicencii()
+		private TaxisDrvAPI.TaxisDrvAPILicInfo aqo()
 		{
 			TaxisDrv.TaxisDrvStatusResult status;
 			status = wl.GetStatus();
@@ -580,7 +580,7 @@ namespace TaxisDrvAPI
 		/// </summary>
 		/// <param name="i"></param>
 		/// <returns></returns>
-		private bool TlacTextu(TaxisDrvAPITlacTextParams i)
+		private bool xr(TaxisDrvAPITlacTextParams i)
 		{
             if (xg != null)
             {
@@ -622,7 +622,7 @@ namespace TaxisDrvAPI
 		/// <param name="i"></param>
 		/// <param name="AClosePort"></param>
 		/// <returns></returns>
-		private string TlacTextu(TaxisDrvAPITlacTextParams i, bool AClosePort)
+		private string xr(TaxisDrvAPITlacTextParams i, bool AClosePort)
 		{
 			if (xg != null)
 			{
@@ -868,7 +868,7 @@ namespace TaxisDrvAPI
 		/// Pokus sa prihlasit a odoslat neodoslane doklady
 		/// </summary>
 		/// <returns></returns>
-		private TaxisDrvAPI.TaxisDrvAPISendStatus[] OdosliNeodoslane(TaxisDrvAPIOdosliNeodoslaneParams i, bool aIbaJeden, bool aSlicneUdaje, bool aAutoClose)
+		private global::TaxisDrvAPI.TaxisDrvAPISendStatus[] OdosliNeodoslane(TaxisDrvAPIOdosliNeodoslaneParams i, bool aIbaJeden, bool aSlicneUdaje, bool aAutoClose)
 		{
 
 			if (xg != null)
@@ -915,7 +915,7 @@ namespace TaxisDrvAPI
 		/// Vytlacenie neodoslanych sprav
 		/// </summary>
 		/// <returns></returns>
-		private void TlacNeodoslaneSpravy(TlacNeodoslaneSpravyPars i)
+		private void xr(TlacNeodoslaneSpravyPars i)
 		{
 			if (xg != null)
 			{

@@ -7,7 +7,7 @@ using System.IO.Ports;
 using System.Web;
 using Newtonsoft.Json; 
 using TaxisDrv;
-using TaxisDrv.Settings;
+using static TaxisDrv.Settings;
 using TaxisDrv.Service;
 using TaxisDrv.CHDU;
 using TaxisDrv.Common;
@@ -16,9 +16,8 @@ using System.Linq;
 using System.Reflection;
 using TaxisDrv.Print;
 using TaxisDrv.Dail;
-using TaxisDrvAPI.Settings;
 using TaxisDrvAPI.PowerShift;
-using TaxisDrv.Print.PrintSettings;
+using static TaxisDrv.Print.PrintSettings;
 using System.Web.Services;
 using System.Web.Services.Protocols;
 using System.Web.Security;
@@ -35,7 +34,7 @@ namespace TaxisDrvAPI {
         #region IntervalovaUzavierka
 
 
-        private IntervalovaUzavierkaStatus IntervalovaUzavierka(IntervalovaUzavierkaPars par)
+        private IntervalovaUzavierkaStatus xr(IntervalovaUzavierkaPars par)
         {
             // ziskat info
             var uzavierka = new IntervalovaUzavierka
@@ -494,7 +493,7 @@ namespace TaxisDrvAPI {
 
         #region PredbeznaUzavierka
 
-        private PredbeznaUzavierkaStatus PredbeznaUzavierka(PredbeznaUzavierkaPars par)
+        private PredbeznaUzavierkaStatus xr(PredbeznaUzavierkaPars par)
         {
 
             // When xg is set, the call is forwarded over REST and not handled locally.
@@ -587,7 +586,7 @@ namespace TaxisDrvAPI {
         /// Vrati status zariadenia.
         /// </summary>
         /// <returns></returns>
-        private TaxisDrvAPIStatus IsTaxisReady(IsTaxisReadyParams par)
+        private TaxisDrvAPIStatus xr(IsTaxisReadyParams par)
         {
             // A negative MaxRozdielDatumov turns the clock check off. A Datum of MinValue means
             // that no time was supplied.
@@ -800,7 +799,7 @@ namespace TaxisDrvAPI {
         }
         #endregion
 
-        private TaxisZamenaPlatidlaStatus ZamenaPlatidla( TaxisZamenaPlatidlaParams par)
+        private TaxisZamenaPlatidlaStatus xr( TaxisZamenaPlatidlaParams par)
         {
             try
             {

@@ -468,7 +468,7 @@ namespace TaxisDrvAPI
                 if (!string.IsNullOrEmpty(mailTo))
                 {
                     TaxisDrv.CHDU.ChduStoredInfo storedInfo = this.aqm().GetChduStoredInfo();
-                    Talterix.BosConnector.BosSetDataResponse response = TaxisSite.akf(storedInfo.RegisterKey, storedInfo.SerialNumber, mailTo, subject, body);
+                    Talterix.BosConnector.BosSetDataResponse response = TaxisSite.SendMail(storedInfo.RegisterKey, storedInfo.SerialNumber, mailTo, subject, body);
                     return response.StateCode == 0;
                 }
             }
@@ -940,7 +940,7 @@ namespace TaxisDrvAPI
                 return status;
             }
             // The transaction id comes from wz. A failure with a nonzero code is returned as is.
-            status = this.wz.__n591c3b8e720204b3d38005d0(parameters.InfoKverkom);
+            status = this.wz.CreateTransaction(parameters.InfoKverkom);
             if (!status.OK && status.ErrorCode != 0)
             {
                 return status;

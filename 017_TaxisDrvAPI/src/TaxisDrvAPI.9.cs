@@ -1123,7 +1123,7 @@ namespace TaxisDrvAPI
                         Message = q.ed(2121067484)
                     };
                 }
-                return wz.__n591c3b8e720204b3d38005d0(prms.DatumOd);
+                return wz.GetAllTransactions(prms.DatumOd);
             }
             catch (Exception e)
             {
@@ -1153,7 +1153,7 @@ namespace TaxisDrvAPI
                 checkPars.CheckMode = (int)prms.TypOverenia;
                 checkPars.CheckTimeout = prms.Timeout;
                 checkPars.CheckAmount = true;
-                TaxisOverQrKodPlatbyStatus status = wz.__n591c3b8e720204b3d38005d0(checkPars);
+                TaxisOverQrKodPlatbyStatus status = wz.CheckPaymentStatus(checkPars);
 
                 // The amount check is skipped when Suma is 0. Both sides are rounded to two
                 // decimals before comparing, so 10.004 and 10.00 match, while 10.01 and 10.00 give
@@ -1198,7 +1198,7 @@ namespace TaxisDrvAPI
                         Message = q.ed(2121067484)
                     };
                 }
-                return wz.__n591c3b8e720204b3d38005d0(prms.IdTransakcie);
+                return wz.GetTransactionInfo(prms.IdTransakcie);
             }
             catch (Exception e)
             {

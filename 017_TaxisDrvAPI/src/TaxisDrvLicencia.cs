@@ -1,5 +1,5 @@
 using System;
-using Talterix.BosConnector;
+using static Talterix.BosConnector;
 
 namespace TaxisDrvAPI
 {

@@ -6,12 +6,12 @@ using System.Security.Cryptography;
 using System.Text.RegularExpressions;
 using TaxisDrv;
 using TaxisKverkom;
-using Talterix.BosConnector;
+using Talterix; using static Talterix.BosConnector;
 using Talterix.Pos;
 
 namespace TaxisDrvAPI
 {
-	public class TaxisSite
+	public partial class TaxisSite
 	{
 		private static TaxisDrvAPIWatchDogSvcSettings watchDogSvcSettings = null;
 
@@ -80,7 +80,7 @@ namespace TaxisDrvAPI
 			return WatchdogService_v2(chduKey, chduId, dkp, version, enableEmpty);
 		}
 
-		internal static BosSetDataResponse ReportVychodzi(TaxisDrvAPIWatchDogMode mode, TaxisDrvAPI taxisAPI, TaxisDrv.CHDU.ChduStoredInfo chduInfo, Pokladnica pokca, double cenaSluzby, string historyKey)
+		internal static BosSetDataResponse ReportVychodzi(TaxisDrvAPIWatchDogMode mode, TaxisDrvAPI taxisAPI, TaxisDrv.CHDU.ChduStoredInfo chduInfo, m pokca, double cenaSluzby, string historyKey)
 		{
 			if (chduInfo == null)
 				return null;

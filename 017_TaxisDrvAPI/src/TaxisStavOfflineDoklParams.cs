@@ -1,6 +1,6 @@
 using System;
 using Newtonsoft.Json;
-using Talterix.BosConnector;
+using static Talterix.BosConnector;
 using TaxisDrv;
 
 namespace TaxisDrvAPI

@@ -9,7 +9,7 @@ namespace Talterix
     using System.Diagnostics;
 
     [System.Runtime.InteropServices.ComVisible(false)]
-    public class BosConnector
+    public partial class BosConnector
     {
         public enum BosAuthMethod
         {
@@ -287,13 +287,13 @@ namespace Talterix
         public BosConnector(string url)
             : this()
         {
-            this.Url = url;
+            this.Url = ToServer(url);
         }
 
         public BosConnector(string url, int timeout)
             : this()
         {
-            this.Url = url;
+            this.Url = ToServer(url);
             // A zero or negative timeout is ignored, and the 60000 ms default set by this() is
             // kept.
             if (timeout > 0)

@@ -5,6 +5,6 @@ internal static class ResourceDecoder
 {
     public static string Lookup(int id)
     {
-        return "R" + id.ToString("X8");
+        return "R_" + id.ToString("X8");
     }
 }
