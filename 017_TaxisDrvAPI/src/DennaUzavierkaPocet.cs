@@ -143,7 +143,7 @@ namespace TaxisDrvAPI
     /// for that payment type.
     /// </summary>
     [Serializable]
-    public class DennaUzavierkaPocetPlatidiel
+    public partial class DennaUzavierkaPocetPlatidiel
     {
         public DennaUzavierkaPocetPlatidiel()
         {

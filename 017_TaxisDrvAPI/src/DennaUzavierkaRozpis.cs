@@ -10,7 +10,7 @@ namespace TaxisDrvAPI
     /// VAT breakdown of a daily closing, kept as one item per distinct (Sadzba, Uroven) pair.
     /// </summary>
     [Serializable]
-    public class DennaUzavierkaRozpis
+    public partial class DennaUzavierkaRozpis
     {
         public DennaUzavierkaRozpis(DateTime datum)
         {

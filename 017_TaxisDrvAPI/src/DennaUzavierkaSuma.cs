@@ -130,7 +130,7 @@ namespace TaxisDrvAPI
     /// Amounts per payment type for one movement type.
     /// </summary>
     [Serializable]
-    public class DennaUzavierkaSumaPlatidiel
+    public partial class DennaUzavierkaSumaPlatidiel
     {
         public DennaUzavierkaSumaPlatidiel()
         {

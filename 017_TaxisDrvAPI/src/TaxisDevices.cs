@@ -419,7 +419,7 @@ namespace TaxisDrvAPI
             tp.TlacVystup = j;
             try {
                 string ox = tp.acz();
-                string html= api.wl.PrintTextTemplated(ox, tp.TlacVystup, TaxisDrv.CHDU.EMessageType.PaymentTag, y);
+                string html= api.wl.PrintTextTemplated(ox, (global::TaxisDrv.TaxisDrvPrintOptions)(tp.TlacVystup), TaxisDrv.CHDU.EMessageType.PaymentTag, y);
                 if (j == TlacVystup.HTML || j == TlacVystup.TlacAjHTML) {
                     i.HTML = html;
                 }

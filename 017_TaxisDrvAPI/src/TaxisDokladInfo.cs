@@ -6,7 +6,7 @@ namespace TaxisDrvAPI
     /// A plain receipt-information record. The internal document id defaults to -1, which means it
     /// has not been set.
     /// </summary>
-    public class TaxisDokladInfo
+    public partial class TaxisDokladInfo
     {
         private int poradoveCislo;
         private long dokladId;

@@ -61,7 +61,7 @@ namespace TaxisDrvAPI
                 // When the object was built from TraceEventPars, those values take precedence and
                 // the setters have no visible effect. The setters matter only when _returnParams
                 // is null.
-                get { if (_returnParams != null) return _returnParams.EventType; else return _eventType; }
+                get { if (_returnParams != null) return (TaxisDrvAPITraceEventType)_returnParams.EventType; else return _eventType; }
                 set { _eventType = value; }
             }
 

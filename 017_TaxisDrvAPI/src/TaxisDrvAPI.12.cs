@@ -541,6 +541,7 @@ namespace TaxisDrvAPI
         DEFAULT,
         YES,
         NO,
+        BASEDONPROPERTIES = DEFAULT,
     }
 
     /// <summary>

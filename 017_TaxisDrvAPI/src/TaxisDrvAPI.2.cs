@@ -303,7 +303,7 @@ private TaxisDrvAPIInitResult InitializeCore(TaxisDrvAPISettings settings) {
                                 isInitialized = false;
                                 throw new TaxisDrvAPIException("CHDU nie je pripojené!");
                             }
-                            Talterix.BosConnector.BosSetDataResponse resAu = TaxisSite.DownloadAU(st.RegisterKey, st.ChduId, this.GetAssemblyVersion());
+                            Talterix.BosConnector.BosSetDataResponse resAu = TaxisSite.DownloadAU(st.RegisterKey, st.ChduId, GetAssemblyVersion());
                             if (resAu != null) {
                                 TaxisDrvAPI.TaxisDrvAPIServerAU apiAu = new TaxisDrvAPI.TaxisDrvAPIServerAU(resAu);
                                 if (apiAu != null) {
@@ -342,7 +342,7 @@ private TaxisDrvAPIInitResult InitializeCore(TaxisDrvAPISettings settings) {
                     }
                 }
                 try {
-                    System.Version apiVer = new System.Version(this.GetAssemblyVersion());
+                    System.Version apiVer = new System.Version(GetAssemblyVersion());
                     System.Version drvVer = new System.Version(this.taxisDriver.GetTaxisDrvVersion());
                     if ((apiVer.Major != drvVer.Major) || (apiVer.Minor != drvVer.Minor) || (apiVer.Build != drvVer.Build)) {
                         initResult.AddWarning(TaxisDrvWarningCode.ApiIsNotTheMostActual, "Nevyhovujúca verzia TaxisDrvAPI!");
@@ -506,62 +506,62 @@ public void SetConfigPaths(string restConfigPath, string webConfigPath, string p
 /// throws unless ignoreMissing is set, and is then left out of the type sent to the server, so only
 /// files actually read are uploaded.
 /// </summary>
-private SaveConfigStatus SaveConfigFiles(TaxisDrv.CHDU.EConfigType configType, string restPath, string webPath, string posPath, string kasaPath, bool ignoreMissing) {
+private SaveConfigStatus SaveConfigFiles(EConfigType configType, string restPath, string webPath, string posPath, string kasaPath, bool ignoreMissing) {
             TaxisDrv.TaxisDrvStatusResult st = taxisDriver.GetStatus();
             if (!st.IsConnectedChdu) {
                 throw new TaxisDrvAPIException("CHDU nie je pripojené!");
             }
             if (string.IsNullOrEmpty(restPath)) {
-                restPath = GetConfigPath(TaxisDrv.CHDU.EConfigType.REST);
+                restPath = GetConfigPath(EConfigType.REST);
             }
             if (string.IsNullOrEmpty(webPath)) {
-                webPath = GetConfigPath(TaxisDrv.CHDU.EConfigType.WEB);
+                webPath = GetConfigPath(EConfigType.WEB);
             }
             if (string.IsNullOrEmpty(posPath)) {
-                posPath = GetConfigPath(TaxisDrv.CHDU.EConfigType.POS);
+                posPath = GetConfigPath(EConfigType.POS);
             }
             if (string.IsNullOrEmpty(kasaPath)) {
-                kasaPath = GetConfigPath(TaxisDrv.CHDU.EConfigType.KASA);
+                kasaPath = GetConfigPath(EConfigType.KASA);
             }
             string paramRest = string.Empty;
             string paramWeb = string.Empty;
             string paramPos = string.Empty;
             string paramKasa = string.Empty;
-            TaxisDrv.CHDU.EConfigType realConfigType = TaxisDrv.CHDU.EConfigType.None;
-            if ((configType & TaxisDrv.CHDU.EConfigType.REST) == TaxisDrv.CHDU.EConfigType.REST) {
+            EConfigType realConfigType = EConfigType.None;
+            if ((configType & EConfigType.REST) == EConfigType.REST) {
                 if ((!string.IsNullOrEmpty(restPath)) && File.Exists(restPath)) {
                     paramRest = File.ReadAllText(restPath);
-                    realConfigType |= TaxisDrv.CHDU.EConfigType.REST;
+                    realConfigType |= EConfigType.REST;
                 } else {
                     if (!ignoreMissing) {
                         throw new TaxisDrvAPIException("Neexistuje konfiguračný súbor REST!");
                     }
                 }
             }
-            if ((configType & TaxisDrv.CHDU.EConfigType.WEB) == TaxisDrv.CHDU.EConfigType.WEB) {
+            if ((configType & EConfigType.WEB) == EConfigType.WEB) {
                 if ((!string.IsNullOrEmpty(webPath)) && File.Exists(webPath)) {
                     paramWeb = File.ReadAllText(webPath);
-                    realConfigType |= TaxisDrv.CHDU.EConfigType.WEB;
+                    realConfigType |= EConfigType.WEB;
                 } else {
                     if (!ignoreMissing) {
                         throw new TaxisDrvAPIException("Neexistuje konfiguračný súbor WEB!");
                     }
                 }
             }
-            if ((configType & TaxisDrv.CHDU.EConfigType.POS) == TaxisDrv.CHDU.EConfigType.POS) {
+            if ((configType & EConfigType.POS) == EConfigType.POS) {
                 if ((!string.IsNullOrEmpty(posPath)) && File.Exists(posPath)) {
                     paramPos = File.ReadAllText(posPath);
-                    realConfigType |= TaxisDrv.CHDU.EConfigType.POS;
+                    realConfigType |= EConfigType.POS;
                 } else {
                     if (!ignoreMissing) {
                         throw new TaxisDrvAPIException("Neexistuje konfiguračný súbor POS!");
                     }
                 }
             }
-            if ((configType & TaxisDrv.CHDU.EConfigType.KASA) == TaxisDrv.CHDU.EConfigType.KASA) {
+            if ((configType & EConfigType.KASA) == EConfigType.KASA) {
                 if ((!string.IsNullOrEmpty(kasaPath)) && File.Exists(kasaPath)) {
                     paramKasa = File.ReadAllText(kasaPath);
-                    realConfigType |= TaxisDrv.CHDU.EConfigType.KASA;
+                    realConfigType |= EConfigType.KASA;
                 } else {
                     if (!ignoreMissing) {
                         throw new TaxisDrvAPIException("Neexistuje konfiguračný súbor KASA!");
@@ -590,7 +590,7 @@ private SaveConfigStatus SaveConfigFiles(TaxisDrv.CHDU.EConfigType configType, s
             };
         }
 
-private Talterix.BosConnector.BosSetDataResponse DownloadConfigFiles(TaxisDrv.CHDU.EConfigType configType) {
+private Talterix.BosConnector.BosSetDataResponse DownloadConfigFiles(EConfigType configType) {
             TaxisDrv.TaxisDrvStatusResult st = taxisDriver.GetStatus();
             if (!st.IsConnectedChdu) {
                 throw new TaxisDrvAPIException("CHDU nie je pripojené!");

@@ -570,7 +570,7 @@ namespace TaxisDrvAPI
 			TaxisDrv.TaxisDrv drv = wl;
 			TaxisDrv.TaxisDrvSendRequest req = new TaxisDrv.TaxisDrvSendRequest();
 			req.DataXml = aDataXml;
-			req.Print = aPrint;
+			req.Print = (global::TaxisDrv.TaxisDrvPrintOptions)(aPrint);
 
 			return new TaxisDrvAPISendStatus(drv.SendReceipt(req));
 		}
@@ -640,7 +640,7 @@ namespace TaxisDrvAPI
 					ot.Typ = TypZasuvky.X;
 					OtvorZasuvGen(ot, false);
 				}
-				return wl.PrintPlainTextTemplated(t, i.TlacVystup, i.Printer);
+				return wl.PrintPlainTextTemplated(t, (global::TaxisDrv.TaxisDrvPrintOptions)(i.TlacVystup), i.Printer);
 
 			}
 			finally
@@ -738,7 +738,7 @@ namespace TaxisDrvAPI
 				TaxisDrv.TaxisDrvSendRequest req = new TaxisDrv.TaxisDrvSendRequest();
 
 				req.Printer = i.Printer;
-				req.Print = i.TlacVystup;
+				req.Print = (global::TaxisDrv.TaxisDrvPrintOptions)(i.TlacVystup);
 				req.Rekapitulacia = rekapitulacia;
 				try
 				{
@@ -872,10 +872,10 @@ namespace TaxisDrvAPI
 		{
 
 			if (xg != null)
-				return (TaxisDrvAPI.TaxisDrvAPISendStatus[])CallREST((object)i);
+				return (global::TaxisDrvAPI.TaxisDrvAPISendStatus[])CallREST((object)i);
 
 			TaxisDrv.TaxisDrvSendResult[] resps;
-			TaxisDrvAPI.TaxisDrvAPISendStatus[] retVal;
+			global::TaxisDrvAPI.TaxisDrvAPISendStatus[] retVal;
 
 			try
 			{
@@ -891,9 +891,9 @@ namespace TaxisDrvAPI
 
 				if (resps != null)
 				{
-					retVal = new TaxisDrvAPI.TaxisDrvAPISendStatus[resps.Length];
+					retVal = new global::TaxisDrvAPI.TaxisDrvAPISendStatus[resps.Length];
 					for (int y = 0; y != retVal.Length; y++)
-						retVal[y] = new TaxisDrvAPI.TaxisDrvAPISendStatus(resps[y]);
+						retVal[y] = new global::TaxisDrvAPI.TaxisDrvAPISendStatus(resps[y]);
 
 					tlacPapiera(EPrintTarget.SLIP);
 

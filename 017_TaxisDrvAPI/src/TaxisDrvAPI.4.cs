@@ -188,7 +188,7 @@ namespace TaxisDrvAPI
         {
             if (xg != null)
             {
-                return (OtvorZasuvkuStatus)xr(pars);
+                return (OtvorZasuvkuStatus)CallREST((object)pars);
             }
 
             try
@@ -223,7 +223,7 @@ namespace TaxisDrvAPI
         {
             if (xg != null)
             {
-                return (TaxisInfoStatus)xr(null, "StavTaxisu", typeof(TaxisInfoStatus));
+                return (TaxisInfoStatus)CallREST(null, "StavTaxisu", typeof(TaxisInfoStatus));
             }
 
 
@@ -301,7 +301,7 @@ namespace TaxisDrvAPI
             // When xg is set, the status comes from xr and the device is not queried locally.
             if (xg != null)
             {
-                return (ChduInfoStatus)xr(null, "StavChdu", typeof(ChduInfoStatus));
+                return (ChduInfoStatus)CallREST(null, "StavChdu", typeof(ChduInfoStatus));
             }
 
 

@@ -133,7 +133,7 @@ namespace TaxisDrvAPI
                 TaxisBlokChduStatus taxisBlokChduStatus = new TaxisBlokChduStatus();
                 taxisBlokChduStatus.OK = true;
                 taxisBlokChduStatus.JeTlaceny = chduBlockData.BlockIndex.IsPrinted;
-                taxisBlokChduStatus.TypSpravy = chduBlockData.BlockIndex.MessageType;
+                taxisBlokChduStatus.TypSpravy = (TypSpravy)(chduBlockData.BlockIndex.MessageType);
                 taxisBlokChduStatus.Data = chduBlockData.Data;
                 taxisBlokChduStatus.IndexBloku = chduBlockData.BlockIndex.Value;
                 return taxisBlokChduStatus;
@@ -158,7 +158,7 @@ namespace TaxisDrvAPI
             {
                 return true;
             }
-            if (Array.IndexOf<TypSpravy>(filter.TypySprav, messageType) >= 0)
+            if (Array.IndexOf<TypSpravy>(filter.TypySprav, (TypSpravy)(messageType)) >= 0)
             {
                 return true;
             }
@@ -229,7 +229,7 @@ namespace TaxisDrvAPI
                 taxisSpravaChduStatus.ZaciatokSpravy = chduMessage.StartBlockID;
                 taxisSpravaChduStatus.PocetBlokov = chduMessage.BlockCount;
                 taxisSpravaChduStatus.JeTlacena = chduMessage.StartBlockIndex.IsPrinted;
-                taxisSpravaChduStatus.TypSpravy = chduMessage.StartBlockIndex.MessageType;
+                taxisSpravaChduStatus.TypSpravy = (TypSpravy)(chduMessage.StartBlockIndex.MessageType);
                 taxisSpravaChduStatus.Request = chduMessage.Request;
                 taxisSpravaChduStatus.Response = chduMessage.Response;
                 taxisSpravaChduStatus.PrintParams = chduMessage.PrintMessage;
@@ -366,7 +366,7 @@ namespace TaxisDrvAPI
             // messages.
             if (xg != null)
             {
-                return (ReportNeodoslaneStatus)this.xr(null, "ERR-803: Táto metóda nie je dostupná v registračnej pokladni. Volaná metóda je určená pre ExtPOS aplikácie.\nRegistračná pokladňa dáta odosiela automaticky. Neodoslané dáta zo služby ExtPOS nebudú v bloku.", typeof(ReportNeodoslaneStatus));
+                return (ReportNeodoslaneStatus)this.CallREST(null, "ERR-803: Táto metóda nie je dostupná v registračnej pokladni. Volaná metóda je určená pre ExtPOS aplikácie.\nRegistračná pokladňa dáta odosiela automaticky. Neodoslané dáta zo služby ExtPOS nebudú v bloku.", typeof(ReportNeodoslaneStatus));
             }
 
             DataMessage[] unsentMessages2 = wl.GetUnsentMessages(new TaxisDrv.TaxisDrv.UnsentMessagesFilter());
@@ -429,7 +429,7 @@ namespace TaxisDrvAPI
                 TypSpravy[] typSpravy = pars.TypSpravy;
                 foreach (TypSpravy typSpravy2 in typSpravy)
                 {
-                    list.Add(typSpravy2);
+                    list.Add((global::TaxisDrv.CHDU.EMessageType)(typSpravy2));
                 }
             }
             ChduFilterMessages chduFilterMessages = new ChduFilterMessages();
@@ -438,7 +438,7 @@ namespace TaxisDrvAPI
             chduFilterMessages.StartDate = pars.DatumOd;
             chduFilterMessages.EndDate = pars.DatumDo;
             chduFilterMessages.MessageTypes = list.ToArray();
-            chduFilterMessages.MessageGroup = pars.SkupinaSprav;
+            chduFilterMessages.MessageGroup = (global::TaxisDrv.CHDU.EMessageGroup)(pars.SkupinaSprav);
             ChduFilterMessages filter = chduFilterMessages;
             try
             {

@@ -24,7 +24,7 @@ namespace TaxisDrvAPI
                 {
 
                     DennaUzavierka uzavierka = new DennaUzavierka();
-                    MessageStamp newStamp = this.CreateDriver().CreateMessageStamp();
+                    MessageStamp newStamp = this.aqm().CreateMessageStamp();
                     EMessageType msgType = EMessageType.PredbeznyPrehlad;
                     // Without any previous message, the type stays PredbeznyPrehlad and the lower
                     // bound stays 0.
@@ -73,11 +73,11 @@ namespace TaxisDrvAPI
                     // This walks backward from the newest used block down to, but not including,
                     // the start block of the previous message. With no previous message the bound
                     // stays 0, so the walk goes down to block 1.
-                    long a = this.CreateDriver().GetUsedBlockCount() - 1;
+                    long a = this.aqm().GetUsedBlockCount() - 1;
                     long aFailBlock = long.MaxValue;
                     while (a > beforeFinantialStatement)
                     {
-                        ChduBlockIndex inf = this.CreateDriver().ReadBlockIndex(a);
+                        ChduBlockIndex inf = this.aqm().ReadBlockIndex(a);
                         if ((inf.IsStampMessage) &&
                             (
                              (inf.MessageType == EMessageType.PrihlasenyOsobitnyDoklad) ||
@@ -89,7 +89,7 @@ namespace TaxisDrvAPI
                             )
                             )
                         {
-                            MessageStampBlock stamp = this.CreateDriver().ReadStampBlock(a);
+                            MessageStampBlock stamp = this.aqm().ReadStampBlock(a);
                             if (stamp != null)
                             {
                                 if (a == long.MaxValue)
@@ -314,7 +314,7 @@ namespace TaxisDrvAPI
                                         uzavierka.DatumUzavierky.Year,
                                          uzavierka.DatumUzavierky.Month,
                                          uzavierka.DatumUzavierky.Day, 23, 59, 59, 999);
-                        this.CreateDriver().WriteBytes(EMessageType.DennaUzavierka, BConvert.GetObjectBytes(uzavierka), newStamp, false);
+                        this.aqm().WriteBytes(EMessageType.DennaUzavierka, BConvert.GetObjectBytes(uzavierka), newStamp, false);
 
                         return EStavVytvoreniaUzavierky.Vytvorena;
                     }
@@ -341,7 +341,7 @@ namespace TaxisDrvAPI
 
             try
             {
-                msg = this.CreateDriver().ReadLastMessage(new EMessageType[] {
+                msg = this.aqm().ReadLastMessage(new EMessageType[] {
                     EMessageType.DennaUzavierka
                 });
             }
@@ -369,7 +369,7 @@ namespace TaxisDrvAPI
                     break;
                 if (msg.Stamp.BeforeFinancialStatement == -1)
                     break;
-                msg = this.CreateDriver().ReadMessage(msg.Stamp.BeforeFinancialStatement);
+                msg = this.aqm().ReadMessage(msg.Stamp.BeforeFinancialStatement);
             }
             // The chain is read newest first, so reversing it returns the reports oldest first.
             if (vysl.Count > 0)
@@ -403,7 +403,7 @@ namespace TaxisDrvAPI
             try
             {
                 ChduMessage uz = null;
-                uz = this.CreateDriver().ReadLastMessage(new EMessageType[] {
+                uz = this.aqm().ReadLastMessage(new EMessageType[] {
                     EMessageType.DennaUzavierka
                 });
                 uzav = BConvert.GetObject(uz.RequestData, typeof(DennaUzavierka)) as DennaUzavierka;
@@ -431,7 +431,7 @@ namespace TaxisDrvAPI
         {
             // When the remote service is configured, the whole call is passed to it and nothing is
             // read locally.
-            if (_restOpt != null) return (DennaUzavierkaStatus)invokeMethod(pars); // implementation by REST API
+            if (_restOpt != null) return (DennaUzavierkaStatus)CallREST(pars); // implementation by REST API
 
             List<DennaUzavierka> res = new List<DennaUzavierka>();
             foreach (ChduMessage ch in loadftMessages(pars.DatumOd, pars.DatumDo))
@@ -463,7 +463,7 @@ namespace TaxisDrvAPI
         {
             // When the remote service is configured, printing is done there. Report creation and
             // port closing below are then skipped.
-            if (_restOpt != null) return (TlacUzavierkyStatus)invokeMethod(pars); // implementation by REST API
+            if (_restOpt != null) return (TlacUzavierkyStatus)CallREST(pars); // implementation by REST API
 
             try
             {

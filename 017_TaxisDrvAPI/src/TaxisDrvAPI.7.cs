@@ -481,7 +481,7 @@ namespace TaxisDrvAPI {
                 try
                 {
                     String html = par.ToJSTaxisDrvDefinitions();
-                    status.HTML = wl.PrintTextTemplated(html, tlacvystup, EMessageType.PrintDenna, printer);
+                    status.HTML = wl.PrintTextTemplated(html, (global::TaxisDrv.TaxisDrvPrintOptions)(tlacvystup), EMessageType.PrintDenna, printer);
                 }
                 catch (Exception) { }
             }
@@ -499,7 +499,7 @@ namespace TaxisDrvAPI {
             // When xg is set, the call is forwarded over REST and not handled locally.
             if( xg != null)
             {
-                return (PredbeznaUzavierkaStatus)this.RestTaxisCall(par);
+                return (PredbeznaUzavierkaStatus)this.CallREST(par);
             }
             try
             {
@@ -569,7 +569,7 @@ namespace TaxisDrvAPI {
             try
             {
                 String html = par.ToJSTaxisDrvDefinitions();
-                string html2 = wl.PrintTextTemplated(html, par.TlacVystup, EMessageType.PrintDenna, printer);
+                string html2 = wl.PrintTextTemplated(html, (global::TaxisDrv.TaxisDrvPrintOptions)(par.TlacVystup), EMessageType.PrintDenna, printer);
                 var st = new TlacUzavierkyStatus();
                 st.HTML = html2;
                 return st;
@@ -855,7 +855,7 @@ namespace TaxisDrvAPI {
                 string html = String.Empty;
                 try
                 {
-                    html = wl.PrintTextTemplated(templPars.ToJSTaxisDrvDefinitions(), templPars.TlacVystup, EMessageType.ChangePaymentMethodMessage, templPars.Printer);
+                    html = wl.PrintTextTemplated(templPars.ToJSTaxisDrvDefinitions(), (global::TaxisDrv.TaxisDrvPrintOptions)(templPars.TlacVystup), EMessageType.ChangePaymentMethodMessage, templPars.Printer);
                 }
                 catch (Exception) {
                     return new TaxisZamenaPlatidlaStatus(result);

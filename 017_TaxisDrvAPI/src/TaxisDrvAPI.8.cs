@@ -195,7 +195,7 @@ namespace TaxisDrvAPI
                 // Nothing is printed for an empty list, and HTML stays an empty string.
                 if (doklady.Count > 0)
                 {
-                    html = this.wl.PrintTextSpecial(q.ed(2121066626), printParams, (object)null, (object)null, (IEnumerable<object>)doklady.ToArray(), parameters.TlacVystup, TaxisDrv.CHDU.EMessageType.AfterCreditNote, parameters.Printer);
+                    html = this.wl.PrintTextSpecial(q.ed(2121066626), printParams, (object)null, (object)null, (IEnumerable<object>)doklady.ToArray(), (global::TaxisDrv.TaxisDrvPrintOptions)(parameters.TlacVystup), TaxisDrv.CHDU.EMessageType.AfterCreditNote, parameters.Printer);
                 }
                 return new TaxisStavOfflineDoklStatus()
                 {
@@ -1006,7 +1006,7 @@ namespace TaxisDrvAPI
                 {
                     string template = tlacTextParams.acz();
                     // HTML is returned only for the HTML outputs.
-                    string html = this.wl.PrintTextTemplated(template, tlacTextParams.TlacVystup, TaxisDrv.CHDU.EMessageType.AfterCreditNote, parameters.Printer);
+                    string html = this.wl.PrintTextTemplated(template, (global::TaxisDrv.TaxisDrvPrintOptions)(tlacTextParams.TlacVystup), TaxisDrv.CHDU.EMessageType.AfterCreditNote, parameters.Printer);
                     if (parameters.TlacVystup == TlacVystup.HTML || parameters.TlacVystup == TlacVystup.TlacAjHTML)
                     {
                         status.HTML = html;

@@ -255,7 +255,7 @@ namespace TaxisDrvAPI
             // one.
             if (xg != null)
             {
-                return (TaxisDrvAPISendStatus)this.xr((object)polohaPars);
+                return (TaxisDrvAPISendStatus)this.CallREST((object)polohaPars);
             }
             #endregion
 
@@ -351,7 +351,7 @@ namespace TaxisDrvAPI
             {
                 // Calls with no parameters are forwarded by endpoint name and expected result type
                 // instead of by parameter type.
-                return (IdentifikacneUdaje)this.xr(null, q.ed(2121070424), typeof(IdentifikacneUdaje));
+                return (IdentifikacneUdaje)this.CallREST(null, q.ed(2121070424), typeof(IdentifikacneUdaje));
             }
             #endregion
 
@@ -406,7 +406,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (IntervalovaUzavierkaStatus)this.xr((object)pars);
+                return (IntervalovaUzavierkaStatus)this.CallREST((object)pars);
             }
             #endregion
             try
@@ -428,7 +428,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (VytvorDennuUzavierkuStatus)this.xr((object)pars);
+                return (VytvorDennuUzavierkuStatus)this.CallREST((object)pars);
             }
             #endregion
             try 
@@ -477,7 +477,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisDrvAPIKopiaStatus)this.xr((object)kopiaPars);
+                return (TaxisDrvAPIKopiaStatus)this.CallREST((object)kopiaPars);
             }
             #endregion
             try
@@ -492,15 +492,15 @@ namespace TaxisDrvAPI
                     // in this order only.
                     if (!String.IsNullOrEmpty(kopiaPars.ChduIdentifikator))
                     {
-                        res = wl.PrintCopy(kopiaPars.ChduIdentifikator, kopiaPars.TlacVystup, kopiaPars.Printer);
+                        res = wl.PrintCopy(kopiaPars.ChduIdentifikator, (global::TaxisDrv.TaxisDrvPrintOptions)(kopiaPars.TlacVystup), kopiaPars.Printer);
                     }
                     else if (kopiaPars.BlockId > 0)
                     {
-                        res = wl.PrintCopy(kopiaPars.BlockId, kopiaPars.TlacVystup, kopiaPars.Printer);
+                        res = wl.PrintCopy(kopiaPars.BlockId, (global::TaxisDrv.TaxisDrvPrintOptions)(kopiaPars.TlacVystup), kopiaPars.Printer);
                     }
                     else if (!String.IsNullOrEmpty(kopiaPars.ExterneId))
                     {
-                        res = wl.PrintCopyExternalId(kopiaPars.ExterneId, kopiaPars.TlacVystup, kopiaPars.Printer);
+                        res = wl.PrintCopyExternalId(kopiaPars.ExterneId, (global::TaxisDrv.TaxisDrvPrintOptions)(kopiaPars.TlacVystup), kopiaPars.Printer);
                     }
                     else if (kopiaPars.CisloDokladu == 0 && kopiaPars.Mesiac == 0 && kopiaPars.Rok == 0)
                     {
@@ -508,7 +508,7 @@ namespace TaxisDrvAPI
                     }
                     else
                     {
-                        res = wl.PrintCopy(kopiaPars.CisloDokladu, kopiaPars.Rok, kopiaPars.Mesiac, kopiaPars.TlacVystup, kopiaPars.Printer);
+                        res = wl.PrintCopy(kopiaPars.CisloDokladu, kopiaPars.Rok, kopiaPars.Mesiac, (global::TaxisDrv.TaxisDrvPrintOptions)(kopiaPars.TlacVystup), kopiaPars.Printer);
                     }
                     return new TaxisDrvAPIKopiaStatus(res);
                 }
@@ -537,7 +537,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisDrvAPIDokladInfoStatus)this.xr((object)doklPars);
+                return (TaxisDrvAPIDokladInfoStatus)this.CallREST((object)doklPars);
             }
             #endregion
             return arj(doklPars);
@@ -623,7 +623,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisDrvAPIStatus)this.xr(null, q.ed(2121044251), typeof(TaxisDrvAPIStatus));
+                return (TaxisDrvAPIStatus)this.CallREST(null, q.ed(2121044251), typeof(TaxisDrvAPIStatus));
             }
             #endregion
             return aqy();
@@ -636,7 +636,7 @@ namespace TaxisDrvAPI
 
             if (xg != null)
             {
-                return (HlaseniePolohyParams)this.xr(null, q.ed(2121070462), typeof(HlaseniePolohyParams));
+                return (HlaseniePolohyParams)this.CallREST(null, q.ed(2121070462), typeof(HlaseniePolohyParams));
             }
             #endregion
             return dajPoslednuPolohu(true);
@@ -649,7 +649,7 @@ namespace TaxisDrvAPI
 
             if (xg != null)
             {
-                return (TaxisDrvAPIStatus)this.xr(null, q.ed(2121070086), typeof(TaxisDrvAPIStatus));
+                return (TaxisDrvAPIStatus)this.CallREST(null, q.ed(2121070086), typeof(TaxisDrvAPIStatus));
             }
             #endregion
 
@@ -668,9 +668,9 @@ namespace TaxisDrvAPI
                 // the request payload.
                 if (tlac)
                 {
-                    return (String)this.xr((object)tlac, q.ed(2121070129), typeof(String));
+                    return (String)this.CallREST((object)tlac, q.ed(2121070129), typeof(String));
                 }
-                return (String)this.xr((object)tlac, q.ed(2121070303), typeof(String));
+                return (String)this.CallREST((object)tlac, q.ed(2121070303), typeof(String));
             }
             #endregion
             return this.xr(tlac);
@@ -692,7 +692,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisBlokChduStatus)this.xr((object)prms);
+                return (TaxisBlokChduStatus)this.CallREST((object)prms);
             }
             #endregion
             return this.xr(prms);
@@ -704,7 +704,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisSpravaChduStatus)this.xr((object)prms);
+                return (TaxisSpravaChduStatus)this.CallREST((object)prms);
             }
             #endregion
             return this.xr(prms);
@@ -716,7 +716,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisStavDokladuStatus)this.xr((object)prms);
+                return (TaxisStavDokladuStatus)this.CallREST((object)prms);
             }
             #endregion
             return this.xr(prms);
@@ -728,7 +728,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisZamenaPlatidlaStatus)this.xr((object)prms);
+                return (TaxisZamenaPlatidlaStatus)this.CallREST((object)prms);
             }
             #endregion
             return this.xr(prms);
@@ -740,7 +740,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisStavOfflineDoklStatus)this.xr((object)prms);
+                return (TaxisStavOfflineDoklStatus)this.CallREST((object)prms);
             }
             #endregion
             return this.xr(prms);
@@ -754,7 +754,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisZmenovaUzavierkaStatus)this.xr((object)prms);
+                return (TaxisZmenovaUzavierkaStatus)this.CallREST((object)prms);
             }
             #endregion
             return this.xr(prms);
@@ -766,7 +766,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisZmenovaUzavierkaStatus)this.xr((object)prms);
+                return (TaxisZmenovaUzavierkaStatus)this.CallREST((object)prms);
             }
             #endregion
             return this.xr(prms);
@@ -778,7 +778,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisQrKodPlatbyStatus)this.xr((object)prms);
+                return (TaxisQrKodPlatbyStatus)this.CallREST((object)prms);
             }
             #endregion
             return this.xr(prms);
@@ -791,7 +791,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisVerziaQrKoduPlatbyStatus)this.xr((object)prms);
+                return (TaxisVerziaQrKoduPlatbyStatus)this.CallREST((object)prms);
             }
             #endregion
             return this.xr(prms);
@@ -804,7 +804,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisQrTransakcieStatus)this.xr((object)prms);
+                return (TaxisQrTransakcieStatus)this.CallREST((object)prms);
             }
             #endregion
             return this.xr(prms);
@@ -816,7 +816,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisOverQrKodPlatbyStatus)this.xr((object)prms);
+                return (TaxisOverQrKodPlatbyStatus)this.CallREST((object)prms);
             }
             #endregion
             return this.xr(prms);
@@ -828,7 +828,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisInfoQrKoduPlatbyStatus)this.xr((object)prms);
+                return (TaxisInfoQrKoduPlatbyStatus)this.CallREST((object)prms);
             }
             #endregion
             return this.xr(prms);
@@ -840,7 +840,7 @@ namespace TaxisDrvAPI
             #region Ak prída požiadavka do API v prípade že používame Kasa API je vykonana z REST API časti TaxisDrvAPI
             if (xg != null)
             {
-                return (TaxisZrusQrKodPlatbyStatus)this.xr((object)prms);
+                return (TaxisZrusQrKodPlatbyStatus)this.CallREST((object)prms);
             }
             #endregion
             return this.xr(prms);
@@ -1091,7 +1091,7 @@ namespace TaxisDrvAPI
                 {
                     String sablona = tlacPars.acz();
                     // HTML is kept only for HTML-producing outputs. A plain print returns no HTML.
-                    String html = wl.PrintTextTemplated(sablona, tlacPars.TlacVystup, QrPlatbaSprava, prms.Printer);
+                    String html = wl.PrintTextTemplated(sablona, (global::TaxisDrv.TaxisDrvPrintOptions)(tlacPars.TlacVystup), QrPlatbaSprava, prms.Printer);
                     if (prms.TlacVystup == TlacVystup.HTML || prms.TlacVystup == TlacVystup.TlacAjHTML)
                     {
                         status.HTML = html;
@@ -1251,7 +1251,7 @@ namespace TaxisDrvAPI
                 try
                 {
                     String sablona = tlacPars.acz();
-                    String html = wl.PrintTextTemplated(sablona, tlacPars.TlacVystup, QrPlatbaSprava, prms.Printer);
+                    String html = wl.PrintTextTemplated(sablona, (global::TaxisDrv.TaxisDrvPrintOptions)(tlacPars.TlacVystup), QrPlatbaSprava, prms.Printer);
                     if (prms.TlacVystup == TlacVystup.HTML || prms.TlacVystup == TlacVystup.TlacAjHTML)
                     {
                         status.HTML = html;

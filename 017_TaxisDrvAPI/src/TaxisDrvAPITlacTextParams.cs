@@ -12,7 +12,7 @@ namespace TaxisDrvAPI
     /// under the root "TlacTextu".
     /// </summary>
     [XmlRoot("TlacTextu")]
-    public class TaxisDrvAPITlacTextParams : IRestApiParams
+    public partial class TaxisDrvAPITlacTextParams : IRestApiParams
     {
         public TaxisDrvAPITlacTextParams()
         {

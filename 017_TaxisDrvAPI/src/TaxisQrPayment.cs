@@ -9,7 +9,7 @@ namespace TaxisDrvAPI
     /// Holds payment data and builds the payment link placed in a QR code; setters do no
     /// validation, checks happen only when the link is generated.
     /// </summary>
-    internal sealed class TaxisQrPayment
+    internal sealed partial class TaxisQrPayment
     {
 
         private string iban;

@@ -57,6 +57,39 @@ internal sealed class am
     {
         file = traceFile;
         records = new TraceRecordList(traceLevel);
+        level = traceLevel;
+    }
+
+    private readonly int level;
+
+    public void fr(TaxisDrv.TaxisDrv.TraceEventType level, string message)
+    {
+        fr((TaxisDrvAPI.TaxisDrvAPI.TaxisDrvAPITraceEventType)(int)level, message);
+    }
+
+    public string fr()
+    {
+        return file;
+    }
+
+    public string apq()
+    {
+        return level.ToString();
+    }
+
+    public int GetLogLevel()
+    {
+        return level;
+    }
+
+    public string GetLogPath()
+    {
+        return string.IsNullOrEmpty(file) ? string.Empty : Path.GetDirectoryName(file);
+    }
+
+    /// <summary>Records are written as they come; nothing is left to write.</summary>
+    public void WriteLog()
+    {
     }
 
     public void fr(TaxisDrvAPI.TaxisDrvAPI.TaxisDrvAPITraceEventType level, string message)

@@ -15,16 +15,6 @@ namespace TaxisDrvAPI
 
         /// <summary>Culture of amounts the API parses and prints (en-US, as the driver).</summary>
         internal static readonly CultureInfo xd = new CultureInfo(1033);
-
-        internal static string GetAssemblyVersion()
-        {
-            return typeof(TaxisDrvAPI).Assembly.GetName().Version.ToString();
-        }
-
-        internal static string GetAssemblyPath()
-        {
-            return Path.GetDirectoryName(typeof(TaxisDrvAPI).Assembly.Location);
-        }
     }
 }
 
@@ -36,12 +26,6 @@ namespace TaxisDrvAPI
     {
         /// <summary>Software licence ticket of the application, when it has one.</summary>
         internal static SoftverLicencia objSoftverLicenc;
-
-        public string NazovEKasy { get; set; }
-
-        public string IdEKasy { get; set; }
-
-        public System.DateTime DatumExpiracieAU { get; internal set; }
 
         /// <summary>
         /// The QR payment constants are read through the API class as TaxisDrvAPI.Utils.

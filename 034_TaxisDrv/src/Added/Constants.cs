@@ -130,16 +130,3 @@ namespace TaxisDrv.Print
     }
 }
 
-namespace TaxisDrv.CHDU
-{
-    /// <summary>Configuration files the API loads and saves: REST, web, POS and cash register.</summary>
-    public enum EConfigType
-    {
-        None = 0,
-        REST = 1,
-        WEB = 2,
-        POS = 3,
-        KASA = 4,
-        All = 5
-    }
-}

@@ -28,7 +28,8 @@ namespace TaxisDrv
             Error = 1,
             Warning = 2,
             Info = 3,
-            TraceCode = 4
+            TraceCode = 4,
+            Debug = 5
         }
 
         internal static TaxisDrvPrint PrintEngine = null;

@@ -59,6 +59,7 @@ namespace TaxisDrv
     public enum SettingParamNames
     {
         LicenseKey,
+        LicencKey = LicenseKey,
     }
 }
 namespace TaxisDrv.CHDU
@@ -249,7 +250,9 @@ namespace TaxisDrv.CHDU
         None = 0,
         OnWriteMessage = 0x1,
         OnExecuteCommand = 0x2,
-        OnWriteOnPort = 0x3
+        OnWriteOnPort = 0x3,
+        AutoConnectOffline = 0x4,
+        AutoConnectAfterTimeout = 0x8,
     }
 }
 namespace TaxisDrv.CHDU
@@ -259,6 +262,7 @@ namespace TaxisDrv.CHDU
         Messages = 0,
         Chdu = 0x1,
         File = Messages,
+        FilterChdu = Chdu,
     }
 }
 namespace TaxisDrv.Common
@@ -283,6 +287,11 @@ namespace TaxisDrv.Common
         InconpatibleDll = 0x00000800,
         RewriteConfigFile = 0x00001000,
         Kverkom = 0x00002000,
+        SettingsDataMissing = 0x00004000,
+        BadLocalDateTime = 0x00008000,
+        SettingsDataIsFromStoredData = 0x00010000,
+        ChduHasNotLatestTaxisDrvKernel = 0x00020000,
+        ApiIsNotTheMostActual = 0x00040000,
         /// <summary>
         /// InitializeDriver is LicenseExpired | NotConnectPrinter = 0x201. A bitwise test against
         /// it is true only when both bits are set.
@@ -382,7 +391,66 @@ namespace TaxisDrv.CHDU
         BeforeLoginMessage = 0x24,
         LicenseTaxIS = 0x25,
         ChangePayment = 0x26,
-        Empty = 0x3f
+        Empty = 0x3f,
+        // Message types the API names from another version of the unit's message set.
+        CorrectTotal = CorrectionTotal,
+        SERVICEMESSAGE = ServiceMessage,
+        CORRECTPAYMENT = ChangePayment,
+        correction = CorrectionReceiptNumber,
+        messageType_InitializationData = StartCHDU,
+        Certificate = AuthData,
+        DennaUzavierka = FinancialStatement,
+        LastFinancialStatement = FinancialStatement,
+        PrintDenna = PrintFinancialStatement,
+        PredbeznyPrehlad = TurnsFinancialStatement,
+        Action = 0x40,
+        AfterCreditNote = 0x41,
+        BarPay = 0x42,
+        BarPayRepair = 0x43,
+        BarPaySent = 0x44,
+        ChangePaymentMethodMessage = 0x45,
+        CreatePrintCorrectionMessage = 0x46,
+        CreatePrintMessage = 0x47,
+        CreatePrintMessageAfterFailure = 0x48,
+        CreatePrintReplaceMessage = 0x49,
+        CreatePrintRequest1En = 0x4a,
+        CreatePrintRequest1EnAfterFailure = 0x4b,
+        CreateRapidFinancialStatement = 0x4c,
+        CreateRequestLocationMessage = 0x4d,
+        CreateRequestRapidFinancialStatement = 0x4e,
+        CreateUpdateRequestLocationMessage = 0x4f,
+        Credit = 0x50,
+        Debet = 0x51,
+        LastMessage = 0x52,
+        MTReceiptMessage = 0x53,
+        MTReceiptMessageExt = 0x54,
+        NeprihlasenaFaktura = 0x55,
+        NeprihlasenaJednoduchaFaktura = 0x56,
+        NeprihlasenaOprava = 0x57,
+        NeprihlasenaPoloha = 0x58,
+        NeprihlasenaZamena = 0x59,
+        NeprihlasenyBezpecnostnyKod = 0x5a,
+        NeprihlasenyOsobitnyDoklad = 0x5b,
+        NeprihlasenyPokladnicnyDoklad = 0x5c,
+        NewFiscalCodeCheckMessage = 0x5d,
+        Oprava = 0x5e,
+        PPay = 0x5f,
+        P_Online = 0x60,
+        P_PoleneCRFS = 0x61,
+        PaymentTag = 0x62,
+        PrihlasenyBezpecnostnyKod = 0x63,
+        PrihlasenyOsobitnyDoklad = 0x64,
+        PrintStub = 0x65,
+        PrintStubNotLogged = 0x66,
+        R_Online = 0x67,
+        R_PosleneCRFS = 0x68,
+        RePay = 0x69,
+        RePayRepair = 0x6a,
+        RePayRepaired = 0x6b,
+        RePayRepairedSent = 0x6c,
+        StampAndFinalMessage = 0x6d,
+        StampMessage = 0x6e,
+        Zamena = 0x6f,
     }
 }
 namespace TaxisDrv.CHDU
@@ -435,6 +503,7 @@ namespace TaxisDrv.CHDU
         LastIfSuccess = 0,
         LastSuccessOrDamaged = 0x1,
         LastSuccess = 0x2,
+        WithData = 0x3,
     }
 }
 namespace TaxisDrv.CHDU
@@ -450,6 +519,19 @@ namespace TaxisDrv.CHDU
         NeplatnyDoklad = 6,
         OpravaCelkovejSumy = 7,
         ZamenaPlatidla = 8,
+        BillPay = UhradaFaktury,
+        CORRECTPAYMENT = ZamenaPlatidla,
+        Pokladnicny = PokladnicnyDoklad,
+        PersonalLocation = Poloha,
+        Withdraw = Vyber,
+        Zamena = ZamenaPlatidla,
+        Oprava = OpravaCelkovejSumy,
+        Standard = PokladnicnyDoklad,
+        Finacial = 9,
+        InAndWithdraw = 10,
+        Replace = 11,
+        StampEOD = 12,
+        VypisovaciDoklad = 13,
     }
 }
 namespace TaxisDrv.WebClient
