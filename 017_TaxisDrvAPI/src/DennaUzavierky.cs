@@ -10,7 +10,7 @@ namespace TaxisDrvAPI
     /// <remarks/>
     [XmlRootAttribute("Uzavierka")]
     [SerializableAttribute()]
-    public class DennaUzavierka
+    public partial class DennaUzavierka
     {
         /// <remarks/>
         [XmlElement("DatumU")]

@@ -7,7 +7,7 @@ namespace TaxisDrvAPI
     /// <summary>
     /// Address for a location report.
     /// </summary>
-    public class HlaseniePolohyAdresa
+    public partial class HlaseniePolohyAdresa
     {
         private string mesto;
         private string psc;

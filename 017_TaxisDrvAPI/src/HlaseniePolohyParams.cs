@@ -6,7 +6,7 @@ namespace TaxisDrvAPI
     using System.Text;
     using System.Xml;
 
-    public class HlaseniePolohyParams : IRestApiParams
+    public partial class HlaseniePolohyParams : IRestApiParams
     {
 
         public HlaseniePolohyParams()

@@ -11,7 +11,7 @@ namespace TaxisDrvAPI
 
     [Serializable]
     [XmlRoot("CHDU")]
-    public class InitializationDriverDataExt
+    public partial class InitializationDriverDataExt
     {
         public InitializationDriverDataExt()
         {

@@ -14,7 +14,7 @@ namespace TaxisDrvAPI
     /// </summary>
     [Serializable]
     [XmlRoot("IntervalovaUzavierka")]
-    public class IntervalovaUzavierka
+    public partial class IntervalovaUzavierka
     {
         /// <summary>
         /// Objekt pre intervalovu uzavierku v prevadzkovatelovi online pokladnice

@@ -11,7 +11,7 @@ namespace TaxisDrvAPI
     /// Analógia na príkazový riadok:
     /// 	/UP:2013-01-01,2013-01-05,TLC x   tlačenie uzahradenej prevádzky (/UP:&lt;od&gt;,&lt;do&gt;,&lt;smennaUzaverka:0/1&gt;
     /// </summary>
-    public class IntervalovaUzavierkaPars : IRestApiParams
+    public partial class IntervalovaUzavierkaPars : IRestApiParams
     {
         /// <summary>
         /// The list fields keep whatever the setters are given. Nothing here checks that DatumOd is

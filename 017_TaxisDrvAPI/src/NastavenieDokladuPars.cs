@@ -6,7 +6,7 @@ namespace TaxisDrvAPI
     /// <summary>
     /// Parametre pre nastavenie čísla dokladu
     /// </summary>
-    public class NastavenieDokladuPars
+    public partial class NastavenieDokladuPars
     {
         /// <summary>
         /// CisloPoslednehoDokladu sets the last-used number, not the next one.

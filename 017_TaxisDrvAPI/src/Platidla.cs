@@ -7,7 +7,7 @@ namespace TaxisDrvAPI
     /// <summary>
     /// Platidlá použité na doklade
     /// </summary>
-    public class Platidla
+    public partial class Platidla
     {
         private Platidlo[] _platidla;
         /// <summary>

@@ -10,7 +10,7 @@ namespace TaxisDrvAPI
     /// <summary>
     /// Predstavuje platidlo.
     /// </summary>
-    public class Platidlo
+    public partial class Platidlo
     {
         private TypPlatidla typ;
         private decimal? hodnota;

@@ -16,7 +16,7 @@ namespace TaxisDrvAPI
     /// Trieda modelujúca pokladničný doklad.
     /// </summary> 
     [XmlRoot("PokladnicnyDoklad")]
-    public class PokladnicnyDokladParams : RegisterReceiptRequest
+    public partial class PokladnicnyDokladParams : RegisterReceiptRequest
     {
         //rozpis DPH
         private RozpisDPH rozpisDPH;

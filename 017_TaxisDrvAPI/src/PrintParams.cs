@@ -8,7 +8,7 @@ namespace TaxisDrvAPI
     /// <summary>
     /// Trieda modelujúca parametre vypísaného pokladničného dokladu.
     /// </summary>
-    public class PrintParams : SerializableDictionary
+    public partial class PrintParams : SerializableDictionary
     {
         #region Konštruktor
 

@@ -76,7 +76,8 @@ namespace TaxisDrvAPI
         /// <summary>
         /// Use custom url (INetWatcherConnectionOk must be registered
         /// </summary>
-        CustomUrl
+        CustomUrl,
+        TaxisWatchDogDisable = Off,
     }
 
     /// <summary>
@@ -450,6 +451,7 @@ namespace TaxisDrvAPI
         Nie,
         IbaPodpisove,
         Vzdy,
+        Nikdy = Nie,
     }
 
     /// <summary>
@@ -499,6 +501,7 @@ namespace TaxisDrvAPI
     {
         Spravy,
         BinarneChdu,
+        CommaDelimitedMessages,
     }
 
     /// <summary>

@@ -688,7 +688,7 @@ private object GetParamValue(TaxisDrv.SettingParamNames paramName, object paramV
                 case SettingParamNames.LicencKey:
                     if (paramValue is TaxisDrv.LicenseKeySettings lic) {
                         try {
-                            TaxisDrv.WebClient.TaxisDrvLicencia apiLic = TaxisSite.DajLicencnyKluc(lic.RegisterKey, lic.ChduId, lic.Dic, lic.Dkp, string.Empty, GetAssemblyVersion());
+                            TaxisDrvLicencia apiLic = TaxisSite.DajLicencnyKluc(lic.RegisterKey, lic.ChduId, lic.Dic, lic.Dkp, string.Empty, GetAssemblyVersion());
                             return apiLic.LicenciaId;
                         } catch (System.Exception) {
                             return string.Empty;

@@ -214,7 +214,7 @@ namespace TaxisDrvAPI
                 // itself, so it has to be added before the document is serialized on the next
                 // line.
                 pars.Doklad.AddPrintParam(q.ed(2121070103), pars.SablonaId);
-                String html = wl.PrintPlainTextTemplated(pars.Doklad.__na09b80655b30dbee09a11763(), pars.TlacVystup, pars.Printer);
+                String html = wl.PrintPlainTextTemplated(pars.Doklad.__na09b80655b30dbee09a11763(), (global::TaxisDrv.TaxisDrvPrintOptions)pars.TlacVystup, pars.Printer);
                 return html;
             }
             finally
@@ -504,7 +504,7 @@ namespace TaxisDrvAPI
                     }
                     else if (kopiaPars.CisloDokladu == 0 && kopiaPars.Mesiac == 0 && kopiaPars.Rok == 0)
                     {
-                        res = this.xr(kopiaPars.TlacVystup, kopiaPars.Printer);
+                        res = this.xr((global::TaxisDrv.TaxisDrvPrintOptions)kopiaPars.TlacVystup, kopiaPars.Printer);
                     }
                     else
                     {

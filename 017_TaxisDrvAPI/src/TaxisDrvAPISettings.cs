@@ -10,7 +10,7 @@ namespace TaxisDrvAPI
     /// <summary>
     /// Nastavenia TaxisDrvAPI.
     /// </summary>
-    public class TaxisDrvAPISettings
+    public partial class TaxisDrvAPISettings
     {
         /// <summary>
         /// Nastavenia TaxisDrvAPI.
@@ -619,7 +619,7 @@ namespace TaxisDrvAPI
             {
                 printTemplatesPath = Path.Combine(TaxisDrvAPI.GetAssemblyPath(), TaxisDrvAPIFileNames.PrintTemplateDir);
             }
-            var autoConnect = this.ChduSettings.AutoConnect;
+            var autoConnect = (EAutoConnectMode)this.ChduSettings.AutoConnect;
             // With auto-disconnect on and no offline auto-connect flag, an after-timeout reconnect
             // flag is added so a disconnected device can be reached again.
             if (this.ChduSettings.AutoDisconnect)
@@ -650,12 +650,12 @@ namespace TaxisDrvAPI
                     BlockWarning = this.ChduSettings.BlockWarning,
                     AutoConnect = autoConnect,
                     WriteInvalidHashStamp = false,
-                    RestoreFileMode = this.ChduSettings.RepairChduMode,
+                    RestoreFileMode = (EAllowRepairChdu)this.ChduSettings.RepairChduMode,
                     CheckExecutingCommand = this.ChduSettings.CheckExecutingCommand,
                     CheckSerialNumber = this.ChduSettings.CheckSerialNumber,
                     AutoDisconnect = this.ChduSettings.AutoDisconnect,
-                    PortReadMode = this.ChduSettings.PortReadMode,
-                    CheckConnectionMode = this.ChduSettings.CheckConnectionMode,
+                    PortReadMode = (global::TaxisDrv.CHDU.ESerialPortreadMode)this.ChduSettings.PortReadMode,
+                    CheckConnectionMode = (global::TaxisDrv.CHDU.ECheckConnectionMode)this.ChduSettings.CheckConnectionMode,
                     ReconnectConnectionCommand = this.ChduSettings.ReconnectConnectionCommand,
                     ReconnectConnectionCommandSleep = this.ChduSettings.ReconnectConnectionCommandSleep,
                     ReconnectConnectionCommandTimeout = this.ChduSettings.ReconnectConnectionCommandTimeout

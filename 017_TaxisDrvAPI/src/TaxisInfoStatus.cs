@@ -57,7 +57,7 @@ namespace TaxisDrvAPI
             // Records the Windows account running this process, which may differ from the account
             // running the service.
             Identita = System.Security.Principal.WindowsIdentity.GetCurrent().Name;
-            LicenciaStatus = result.LicenseState;
+            LicenciaStatus = (LicenciaStatus)result.LicenseState;
             ExpiraciaLicencie = result.ExpirationLicense;
             // FM site is optional; if it is absent, FMServerUrl stays null.
             if (TaxisDrvAPI.fmSite != null)

@@ -8,7 +8,7 @@ namespace TaxisDrvAPI
 	/// <summary>
 	/// Status načítania čitačky
 	/// </summary>
-	public class TaxisPosTerminalStatus : TaxisStatus		
+	public partial class TaxisPosTerminalStatus : TaxisStatus		
 	{
 		#region Variables
 		/// <summary>

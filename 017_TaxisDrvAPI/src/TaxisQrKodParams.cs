@@ -3,7 +3,7 @@ namespace TaxisDrvAPI
 	/// <summary>
 	/// Konfigurácia vygenerovania QR kódu
 	/// </summary>
-	public class TaxisQrKodParams
+	public partial class TaxisQrKodParams
 	{
 		#region Variables
 		/// <summary>

@@ -3,7 +3,7 @@ using System.Xml.Serialization;
 namespace TaxisDrvAPI
 {
     [XmlRootAttribute("Vklad")]
-    public class VkladParams : RegisterReceiptRequest
+    public partial class VkladParams : RegisterReceiptRequest
     {
         /// <summary>
         /// Passes "Vklad" to the base; the amount goes into PartialAmount.

@@ -3,7 +3,7 @@ using System.Xml.Serialization;
 namespace TaxisDrvAPI
 {
     [XmlRootAttribute("Vyber")]
-    public class VyberParams : RegisterReceiptRequest
+    public partial class VyberParams : RegisterReceiptRequest
     {
         /// <summary>
         /// Passes "Vyber" to the base; the amount goes into PartialAmount.

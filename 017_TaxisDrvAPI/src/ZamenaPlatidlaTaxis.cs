@@ -7,7 +7,7 @@ namespace TaxisDrvAPI
     /// Correction that moves an amount from one payment type to another; the Dovod text becomes the
     /// message.
     /// </summary>
-    internal sealed class ZamenaPlatidlaTaxis : CorrectMessage
+    internal sealed partial class ZamenaPlatidlaTaxis : CorrectMessage
     {
         internal ZamenaPlatidlaTaxis(TaxisZamenaPlatidlaParams vzp)
         {

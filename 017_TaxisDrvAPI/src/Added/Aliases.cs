@@ -143,3 +143,57 @@ namespace TaxisDrvAPI
         internal string ToJSTaxisDrvDefinitions() { return ToStringXml(); }
     }
 }
+
+namespace TaxisDrvAPI
+{
+    public partial class IntervalovaUzavierka
+    {
+        internal static void FillPrintParams(PrintParams p, DennaUzavierkaPocet prihlasene, DennaUzavierkaPocet neprihlasene, CultureInfo ci)
+        {
+            PrintDenneUzavierkyPocet(p, prihlasene, neprihlasene, ci);
+        }
+
+        internal static void FillPrintParams(PrintParams p, DennaUzavierkaSuma prihlasene, DennaUzavierkaSuma neprihlasene, CultureInfo ci)
+        {
+            PrintDenneUzavierkySuma(p, prihlasene, neprihlasene, ci);
+        }
+
+        internal void PrintParams(PrintParams p, CultureInfo ci, global::TaxisDrv.Print.PrintSettings.PaymentDefs payments)
+        {
+            Print(p, ci, payments);
+        }
+    }
+
+    public partial class DennaUzavierka
+    {
+        internal void PrintParams(PrintParams p, CultureInfo ci, global::TaxisDrv.Print.PrintSettings.PaymentDefs payments)
+        {
+            FillPrintParams(p, ci, payments);
+        }
+    }
+
+    public partial class HlaseniePolohyAdresa
+    {
+        internal void ToXml(System.Xml.XmlTextWriter w) { Serializuj(w); }
+
+        internal void Validate() { Validuj(); }
+    }
+
+    public partial class HlaseniePolohyParams
+    {
+        internal static HlaseniePolohyParams aqc(string xml) { return FromXml(xml); }
+
+        internal void aqd() { Validate(); }
+
+        internal string lh() { return ToXml(); }
+    }
+}
+
+namespace TaxisDrvAPI
+{
+    public partial class PokladnicnyDokladParams
+    {
+        /// <summary>The receipt's data as the driver's print templates read it.</summary>
+        internal string __na09b80655b30dbee09a11763() { return GetXmlPokladDoklad(); }
+    }
+}

@@ -89,6 +89,8 @@ namespace TaxisDrvAPI
 
     internal static class R
     {
+        internal const string TaxisDrvApi_Uzavierka_Print_NoEod = "TaxisDrvApi_Uzavierka_Print_NoEod";
+
         internal static class S
         {
             internal const string Date_Print_Format = "Date_Print_Format";
@@ -152,6 +154,11 @@ namespace TaxisDrvAPI
         internal static string GetString(int id)
         {
             return ((TaxisDrvStringTable)id).ToString();
+        }
+
+        internal static string GetString(int id, int table)
+        {
+            return GetString(id);
         }
     }
 

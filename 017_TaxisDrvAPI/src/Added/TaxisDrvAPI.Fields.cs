@@ -143,5 +143,25 @@ namespace TaxisDrvAPI
         private TaxisDrvAPIStatus aqy() { return GetTaxisStatus(); }
 
         private TaxisStatus ari(bool tolerujNedostupnyCas) { return SkontrolujCas(tolerujNedostupnyCas); }
+
+        private TaxisDrvAPIInitResult xr(string auXml, string auPassword) { return LoadAuthData(auXml, auPassword); }
+
+        private TaxisDrvAPIInitResult arf(string iuXml) { return LoadAU(iuXml); }
+
+        private TaxisDrvAPISendStatus xr(string dataXml, TlacVystup tlac) { return OdosliDoklad(dataXml, tlac); }
+
+        private global::TaxisDrvAPI.TaxisDrvAPISendStatus[] xr(TaxisDrvAPIOdosliNeodoslaneParams p, bool ibaJeden, bool slicneUdaje, bool autoClose) { return OdosliNeodoslane(p, ibaJeden, slicneUdaje, autoClose); }
+
+        private Talterix.BosConnector.BosSetDataResponse xr(m messageType) { return SendWatchDog(messageType); }
+
+        private long xr(global::TaxisDrv.CHDU.ChduDriver driver, DateTime from, DateTime to, long resultBlockId) { return GetStampMessageIndexFromTo(driver, from, to, resultBlockId); }
+
+        private global::TaxisDrv.CHDU.ChduMessage xr(global::TaxisDrv.CHDU.ChduDriver driver, string uniqueBlockId, global::TaxisDrv.CHDU.EMessageType[] filter, DateTime from, DateTime to) { return GetStampedMessage(driver, uniqueBlockId, filter, from, to); }
+
+        private global::TaxisDrv.CHDU.ChduMessage xr(global::TaxisDrv.CHDU.ChduDriver driver, int receiptNumber, int year, int month) { return GetStampedMessage(driver, receiptNumber, year, month); }
+
+        private IntervalovaUzavierkaStatus xr(IntervalovaUzavierka uzavierka, TlacVystup tlac, string sablonaId, PrintParams printParams, string printer) { return IntervalovaUzavierka(uzavierka, tlac, sablonaId, printParams, printer); }
+
+        private static int xr(TaxisDokladInfo i, TaxisDokladInfo j) { return Compare(i, j); }
     }
 }

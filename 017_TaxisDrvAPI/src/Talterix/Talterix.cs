@@ -57,7 +57,7 @@ namespace Talterix
 
         }
 
-        public class BosDataRequest
+        public partial class BosDataRequest
         {
             private string _type;
             private string _query;

@@ -32,6 +32,10 @@ namespace TaxisDrv.CHDU
         [XmlElement("MSG"), DefaultValue("")]
         public string Message { get; set; }
 
+        /// <summary>The code under the name the API sets it by.</summary>
+        [XmlIgnore]
+        public int UserCode { get { return Code; } set { Code = value; } }
+
         public EServiceMessage GetSMType()
         {
             return (EServiceMessage)Type;

@@ -214,7 +214,10 @@ namespace TaxisDrv.CHDU
         SlotA = 1,
         SlotB = 2,
         Default = 3,
-        Settings = 4
+        Settings = 4,
+        CashDrawerNone = Undefined,
+        CashDrawerA = SlotA,
+        CashDrawerB = SlotB
     }
 }
 namespace TaxisDrv.CHDU
@@ -570,6 +573,8 @@ namespace TaxisDrv.CHDU
         ChangeStampVersion = 0x7,
         BeforeResetChdu = 0x8,
         ChangeChdu = 0x9,
+        UserMessageText = User,
+        InitStoppedDevice = 0xa,
     }
 }
 namespace TaxisDrv.CHDU
