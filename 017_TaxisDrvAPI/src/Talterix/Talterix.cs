@@ -408,7 +408,7 @@ namespace Talterix
             request = (HttpWebRequest)WebRequest.Create(uri);
             request.Timeout = this.Timeout;
             // Hlavicky
-            request.Headers.Add("Accept", "utf-8");
+            request.Accept = "utf-8";
             request.Headers.Add("Api-RequestType", i);
             request.Headers.Add("Authentication", this.AuthMethod.ToString());
             // ASCII encoding turns any non-ASCII character in the credentials into '?'. A null
@@ -605,7 +605,7 @@ namespace Talterix
             Stopwatch sw = new Stopwatch();
             HttpWebResponse response = null;
 
-            request.Headers.Add("Accept", "utf-8");
+            request.Accept = "utf-8";
             request.Headers.Add("Api-RequestType", req.HelperRequestType);
             request.Headers.Add("Authentication", this.AuthMethod.ToString());
             request.Headers.Add(
