@@ -492,6 +492,11 @@ namespace TaxisDrvAPI
         Store_Table = 8,
         Hama = 16,
         BasaAutodrvAPI = 32,
+        Tlaciaren = Tlacit,
+        DisplejAVystupnaTlaciaren = Tlacit,
+        Subor = HTML,
+        OdovzdatHtml = HTML,
+        Spolu = TlacAjHTML,
     }
 
     /// <summary>
@@ -652,6 +657,8 @@ namespace TaxisDrvAPI
         X,
         A,
         B,
+        Zasuvka1 = A,
+        Zasuvka2 = B,
     }
 
     /// <summary>

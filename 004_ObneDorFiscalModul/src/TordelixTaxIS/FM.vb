@@ -6,11 +6,9 @@ Imports System.Linq
 Imports TaxisDrvAPI
 
 
-Namespace TordelixTaxIS
+Namespace KasoTaxIS
 Partial Public Class FM
-	' Povinné Fiškálne funkcie
-	Private Client As TaxisDrvAPI.TaxisDrvAPI
-	Private Kverkom As Kverkom
+	' Povinné Fiškálne funkcie (Client and Kverkom are the fields declared in KasoTaxIS/FM)
 
 	'tlač všeobecného reportu
 	Private Function PrintIUReport(ByVal DatumCasOd As DateTime, ByVal DatumCasDo As DateTime, ByVal Podrobna As Boolean, ByVal Poznamka As String) As Boolean

@@ -1,6 +1,6 @@
 Imports System.Xml.Serialization
 
-Namespace TordelixTaxIS
+Namespace KasoTaxIS
 Public Class UhradaFaMulti
     ''' <summary> ID transakcie plátobnej brány zo zákazníckeho QR kódu </summary>
     Public Property QrKodTransakciaId As String
