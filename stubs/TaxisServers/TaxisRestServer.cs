@@ -59,8 +59,11 @@ namespace TaxisServers
 
         protected override void Handle(HttpListenerContext context, string body)
         {
-            string expected = "Basic " + Convert.ToBase64String(Encoding.ASCII.GetBytes(dkp + ":" + password));
-            if (context.Request.Headers["Authorization"] != expected)
+            // The API signs in with DKP and password, or (basic mode) as CHDULESS with the DKP.
+            string withPassword = "Basic " + Convert.ToBase64String(Encoding.ASCII.GetBytes(dkp + ":" + password));
+            string basic = "Basic " + Convert.ToBase64String(Encoding.ASCII.GetBytes("CHDULESS:" + dkp));
+            string given = context.Request.Headers["Authorization"];
+            if (given != withPassword && given != basic)
             {
                 Reply(context, 401, "text/plain", "Unauthorized");
                 return;
