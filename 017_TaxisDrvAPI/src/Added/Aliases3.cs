@@ -55,8 +55,8 @@ namespace TaxisDrvAPI
     }
 
     /// <summary>
-    /// Asks the update server for a newer program version. The program is not updated from here;
-    /// the answer only goes to the trace.
+    /// The check for a newer program version on the update server. The update itself is not part
+    /// of the source, so nothing is asked or downloaded here.
     /// </summary>
     internal static class p
     {
