@@ -7,7 +7,7 @@ using System.Xml;
 using System.Xml.Serialization;
 using TaxisDrv;
 using TaxisDrv.Common;
-using TaxisDrv.Print.PrintSettings;
+using static TaxisDrv.Print.PrintSettings;
 using TaxisDrv.WebClient;
 
 namespace TaxisDrvAPI
@@ -16,7 +16,7 @@ namespace TaxisDrvAPI
     /// Trieda modelujúca pokladničný doklad.
     /// </summary> 
     [XmlRoot("PokladnicnyDoklad")]
-    public class PokladnicnyDokladParams : RegisterReceiptRequest
+    public partial class PokladnicnyDokladParams : RegisterReceiptRequest
     {
         //rozpis DPH
         private RozpisDPH rozpisDPH;
