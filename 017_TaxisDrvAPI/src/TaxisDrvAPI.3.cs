@@ -154,7 +154,7 @@ namespace TaxisDrvAPI
                 };
 
 
-				Retour = TlacTextu(print, false);
+				Retour = xr(print, false);
 			}
 			finally
 			{
@@ -189,7 +189,7 @@ namespace TaxisDrvAPI
 		/// Vrati informaciu o licencii z web stranky
 		/// </summary>
 		/// <returns></returns>
-		private TaxisDrvAPI.TaxisDrvAPILicInfo InfoOLicencii()
+		private TaxisDrvAPI.TaxisDrvAPILicInfo aqo()
 		{
 			TaxisDrv.TaxisDrvStatusResult status;
 			status = wl.GetStatus();
@@ -570,7 +570,7 @@ namespace TaxisDrvAPI
 			TaxisDrv.TaxisDrv drv = wl;
 			TaxisDrv.TaxisDrvSendRequest req = new TaxisDrv.TaxisDrvSendRequest();
 			req.DataXml = aDataXml;
-			req.Print = aPrint;
+			req.Print = (global::TaxisDrv.TaxisDrvPrintOptions)(aPrint);
 
 			return new TaxisDrvAPISendStatus(drv.SendReceipt(req));
 		}
@@ -580,7 +580,7 @@ namespace TaxisDrvAPI
 		/// </summary>
 		/// <param name="i"></param>
 		/// <returns></returns>
-		private bool TlacTextu(TaxisDrvAPITlacTextParams i)
+		private bool xr(TaxisDrvAPITlacTextParams i)
 		{
             if (xg != null)
             {
@@ -622,7 +622,7 @@ namespace TaxisDrvAPI
 		/// <param name="i"></param>
 		/// <param name="AClosePort"></param>
 		/// <returns></returns>
-		private string TlacTextu(TaxisDrvAPITlacTextParams i, bool AClosePort)
+		private string xr(TaxisDrvAPITlacTextParams i, bool AClosePort)
 		{
 			if (xg != null)
 			{
@@ -640,7 +640,7 @@ namespace TaxisDrvAPI
 					ot.Typ = TypZasuvky.X;
 					OtvorZasuvGen(ot, false);
 				}
-				return wl.PrintPlainTextTemplated(t, i.TlacVystup, i.Printer);
+				return wl.PrintPlainTextTemplated(t, (global::TaxisDrv.TaxisDrvPrintOptions)(i.TlacVystup), i.Printer);
 
 			}
 			finally
@@ -738,7 +738,7 @@ namespace TaxisDrvAPI
 				TaxisDrv.TaxisDrvSendRequest req = new TaxisDrv.TaxisDrvSendRequest();
 
 				req.Printer = i.Printer;
-				req.Print = i.TlacVystup;
+				req.Print = (global::TaxisDrv.TaxisDrvPrintOptions)(i.TlacVystup);
 				req.Rekapitulacia = rekapitulacia;
 				try
 				{
@@ -868,14 +868,14 @@ namespace TaxisDrvAPI
 		/// Pokus sa prihlasit a odoslat neodoslane doklady
 		/// </summary>
 		/// <returns></returns>
-		private TaxisDrvAPI.TaxisDrvAPISendStatus[] OdosliNeodoslane(TaxisDrvAPIOdosliNeodoslaneParams i, bool aIbaJeden, bool aSlicneUdaje, bool aAutoClose)
+		private global::TaxisDrvAPI.TaxisDrvAPISendStatus[] OdosliNeodoslane(TaxisDrvAPIOdosliNeodoslaneParams i, bool aIbaJeden, bool aSlicneUdaje, bool aAutoClose)
 		{
 
 			if (xg != null)
-				return (TaxisDrvAPI.TaxisDrvAPISendStatus[])CallREST((object)i);
+				return (global::TaxisDrvAPI.TaxisDrvAPISendStatus[])CallREST((object)i);
 
 			TaxisDrv.TaxisDrvSendResult[] resps;
-			TaxisDrvAPI.TaxisDrvAPISendStatus[] retVal;
+			global::TaxisDrvAPI.TaxisDrvAPISendStatus[] retVal;
 
 			try
 			{
@@ -891,9 +891,9 @@ namespace TaxisDrvAPI
 
 				if (resps != null)
 				{
-					retVal = new TaxisDrvAPI.TaxisDrvAPISendStatus[resps.Length];
+					retVal = new global::TaxisDrvAPI.TaxisDrvAPISendStatus[resps.Length];
 					for (int y = 0; y != retVal.Length; y++)
-						retVal[y] = new TaxisDrvAPI.TaxisDrvAPISendStatus(resps[y]);
+						retVal[y] = new global::TaxisDrvAPI.TaxisDrvAPISendStatus(resps[y]);
 
 					tlacPapiera(EPrintTarget.SLIP);
 
@@ -915,7 +915,7 @@ namespace TaxisDrvAPI
 		/// Vytlacenie neodoslanych sprav
 		/// </summary>
 		/// <returns></returns>
-		private void TlacNeodoslaneSpravy(TlacNeodoslaneSpravyPars i)
+		private void xr(TlacNeodoslaneSpravyPars i)
 		{
 			if (xg != null)
 			{
