@@ -56,34 +56,3 @@ namespace DevExpress.XtraEditors.Controls
     }
 }
 
-namespace DevExpress.XtraEditors.Repository
-{
-    public class RepositoryItem : Component { public object Tag { get; set; } }
-    public class RepositoryItemComboBox : RepositoryItem
-    {
-        public RepositoryItemComboBox() { Items = CreateItemCollection(); }
-        protected virtual Controls.ComboBoxItemCollection CreateItemCollection() => new Controls.ComboBoxItemCollection(this);
-        public Controls.ComboBoxItemCollection Items { get; }
-    }
-    public class RepositoryItemImageComboBox : RepositoryItemComboBox
-    {
-        protected override Controls.ComboBoxItemCollection CreateItemCollection() => new Controls.ImageComboBoxItemCollection(this);
-        public new Controls.ImageComboBoxItemCollection Items => (Controls.ImageComboBoxItemCollection)base.Items;
-    }
-}
-
-namespace DevExpress.XtraEditors
-{
-    /// <summary>An image combo: a ComboBox listing the items of its Properties; EditValue is the chosen item's value.</summary>
-    public class ImageComboBoxEdit : System.Windows.Forms.ComboBox
-    {
-        public ImageComboBoxEdit() { DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList; }
-        public Repository.RepositoryItemImageComboBox Properties { get; } = new Repository.RepositoryItemImageComboBox();
-        void Sync() { if (Items.Count != Properties.Items.Count) { Items.Clear(); foreach (var i in Properties.Items) Items.Add(i); } }
-        public object EditValue
-        {
-            get { Sync(); return (SelectedItem as Controls.ImageComboBoxItem)?.Value; }
-            set { Sync(); SelectedItem = Properties.Items.GetItem(value); }
-        }
-    }
-}
