@@ -257,6 +257,8 @@ namespace DevExpress.XtraBars
         public event EventHandler Popup;
         public event EventHandler CloseUp;
         public event EventHandler GetItemData;
+        public event LinkEventHandler LinkAdded;
+        internal void RaiseLinkAdded(BarItemLink l) => LinkAdded?.Invoke(this, new LinkEventArgs(l));
         public BarItemLink AddItem(BarItem item) => ItemLinks.Add(item);
         public void AddItems(BarItem[] items) { foreach (var i in items) ItemLinks.Add(i); }
         public BarItemLink InsertItem(BarItemLink before, BarItem item) => ItemLinks.Insert(before, item);
@@ -464,7 +466,7 @@ namespace DevExpress.XtraBars
         BarItemLink MakeLink(BarItem item) { if (item.Manager == null) item.Manager = OwnerBar?.Manager ?? OwnerItem?.Manager ?? OwnerMenu?.Manager; return new BarItemLink(item, this); }
         public int Count => links.Count;
         public BarItemLink this[int i] => links[i];
-        public BarItemLink Add(BarItem item) { var l = MakeLink(item); links.Add(l); item.Links.Add(l); Changed(); return l; }
+        public BarItemLink Add(BarItem item) { var l = MakeLink(item); links.Add(l); item.Links.Add(l); Changed(); (OwnerItem as BarCustomContainerItem)?.RaiseLinkAdded(l); return l; }
         public BarItemLink Add(BarItem item, bool beginGroup) { var l = Add(item); l.BeginGroup = beginGroup; return l; }
         public BarItemLink Add(BarItem item, bool beginGroup, string keyTip) => Add(item, beginGroup);
         public BarItemLink Add(BarItem item, bool beginGroup, string keyTip, string dropDownKeyTip, bool visible) { var l = Add(item, beginGroup); l.Visible = visible; return l; }
@@ -611,6 +613,7 @@ namespace DevExpress.XtraBars
     /// <summary>The bar manager of a form.</summary>
     public class BarManager : Component, ISupportInitialize
     {
+        protected virtual bool ProcessCommandKey(Keys key) => false;
         public BarManager() { Bars = new Bars(this); Items = new BarItems(this); }
         public BarManager(IContainer container) : this() { container?.Add(this); }
         public Bars Bars { get; }

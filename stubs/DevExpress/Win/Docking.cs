@@ -506,7 +506,7 @@ namespace DevExpress.XtraBars.Helpers { public static class SkinHelper { public 
 namespace DevExpress.XtraBars.Controls { public static class Animator { public static bool AllowFadeAnimation { get; set; } = true; } }
 namespace DevExpress.XtraBars.Localization { public class BarLocalizer { public static BarLocalizer Active { get; set; } = new BarLocalizer(); } }
 namespace DevExpress.XtraBars.ViewInfo { public class BarLinkViewInfo { public BarItemLink Link { get; set; } public Rectangle Bounds { get; set; } } public class BarButtonLinkViewInfo : BarLinkViewInfo { } public class BarControlViewInfo { } }
-namespace DevExpress.XtraBars.Painters { public class BarPainter { } public class SkinBarPainter : BarPainter { public SkinBarPainter(object paintStyle) { } } }
+namespace DevExpress.XtraBars.Painters { public class BarPainter { public virtual void DrawBackground(Utils.Drawing.GraphicsInfoArgs e, ViewInfo.BarControlViewInfo info, object sourceInfo) { } protected virtual void DrawLink(Utils.Drawing.GraphicsInfoArgs e, ViewInfo.BarControlViewInfo viewInfo, ViewInfo.BarLinkViewInfo item) { } } public class SkinBarPainter : BarPainter { public SkinBarPainter(object paintStyle) { } } }
 namespace DevExpress.XtraBars.Styles { public class BarManagerPaintStyle { } }
 namespace DevExpress.XtraBars.Commands { public class BarItemCommand { } }
 namespace DevExpress.XtraBars.Commands.Ribbon { public class RibbonCommand { } }

@@ -143,12 +143,15 @@ namespace DevExpress.XtraEditors
             Properties.RaiseEditValueChanging(this, e);
             EditValueChanging?.Invoke(this, e);
         }
-        protected virtual void OnEditValueChanged()
+        protected virtual void OnEditValueChanged() { IsModified = true; RaiseEditValueChanged(); }
+        protected virtual void RaiseEditValueChanged()
         {
-            IsModified = true;
             Properties.RaiseEditValueChanged(this, EventArgs.Empty);
             EditValueChanged?.Invoke(this, EventArgs.Empty);
         }
+        bool loaded;
+        protected override void OnCreateControl() { base.OnCreateControl(); if (!loaded) { loaded = true; OnLoaded(); } }
+        protected virtual void OnLoaded() { }
         /// <summary>Puts EditValue's shown form into the hosted control.</summary>
         protected void SyncInner() { if (updating || inner == null) return; updating = true; try { UpdateInner(); } finally { updating = false; } }
         protected virtual void UpdateInner() { if (inner != null) inner.Text = DisplayText; }
@@ -379,12 +382,19 @@ namespace DevExpress.XtraEditors
             if (!IsPopupOpen) return;
             IsPopupOpen = false; DoHidePopup();
             var e = new CloseUpEventArgs(EditValue, mode != PopupCloseMode.Cancel, mode);
+            OnPopupClosing(e);
             Properties.RaiseCloseUp(this, e); CloseUp?.Invoke(this, e);
             if (e.AcceptValue) EditValue = e.Value;
             var c = new ClosedEventArgs(mode); Properties.RaiseClosed(this, c); Closed?.Invoke(this, c);
             OnPopupClosed(mode);
         }
         protected virtual void OnPopupShown() { }
+        protected virtual void OnPopupClosing(CloseUpEventArgs e) { }
+        protected virtual PopupBaseForm CreatePopupForm() => new PopupBaseForm { OwnerEdit = this };
+        protected virtual void FindClick(string text, bool isButtonClick) { }
+        protected virtual void UpdateMaskBoxProperties(bool always) { }
+        public virtual bool AcceptsReturn { get; set; }
+        public virtual bool AcceptsTab { get; set; }
         protected virtual void OnPopupClosed(PopupCloseMode closeMode) { }
         protected virtual void RaiseQueryCloseUp(CancelEventArgs e) => QueryCloseUp?.Invoke(this, e);
         protected override void OnClickButton(ButtonPressedEventArgs e)
@@ -414,6 +424,8 @@ namespace DevExpress.XtraEditors
         public new RepositoryItemComboBox Properties => (RepositoryItemComboBox)((BaseEdit)this).Properties;
         public event EventHandler SelectedIndexChanged;
         public event EventHandler SelectedValueChanged;
+        public event ListBoxDrawItemEventHandler DrawItem;
+        protected void RaiseDrawItem(ListBoxDrawItemEventArgs e) => DrawItem?.Invoke(this, e);
         protected virtual void OnSelectedIndexChanged() { SelectedIndexChanged?.Invoke(this, EventArgs.Empty); SelectedValueChanged?.Invoke(this, EventArgs.Empty); }
         protected virtual IList ListItems() => ((BaseEdit)this).Properties is RepositoryItemComboBox c ? c.Items.Cast<object>().ToList() : new List<object>();
         protected virtual object ValueOfListItem(object item) => item;
@@ -515,9 +527,10 @@ namespace DevExpress.XtraEditors
             var row = Properties.GetDataSourceRowByDisplayValue(text);
             if (row != null) return ValueOfListItem(row);
             var e = new ProcessNewValueEventArgs(text);
-            if (text.Length > 0 && Properties.RaiseProcessNewValue(this, e)) return e.DisplayValue;
+            if (text.Length > 0) { ProcessNewValue?.Invoke(this, e); if (e.Handled || Properties.RaiseProcessNewValue(this, e)) return e.DisplayValue; }
             return Properties.AcceptEditorTextAsNewValue && text.Length > 0 ? text : EditValue;
         }
+        public event ProcessNewValueEventHandler ProcessNewValue;
         public object GetSelectedDataRow() => Properties.GetDataSourceRowByKeyValue(EditValue);
         public int ItemIndex { get => SelectedIndex; set => SelectedIndex = value; }
         public object GetColumnValue(string fieldName) => Repository.LookUpData.GetValue(GetSelectedDataRow(), fieldName);
@@ -594,6 +607,8 @@ namespace DevExpress.XtraEditors
         }
         public new RepositoryItemTimeEdit Properties => (RepositoryItemTimeEdit)((BaseEdit)this).Properties;
         public DateTime Time { get => EditValue is DateTime d ? d : DateTime.MinValue; set => EditValue = value; }
+        public event CloseUpEventHandler CloseUp;
+        protected override void OnLeave(EventArgs e) { base.OnLeave(e); CloseUp?.Invoke(this, new CloseUpEventArgs(EditValue)); }
         protected override void UpdateInner() { if (Picker == null) return; pickUpdating = true; try { if (EditValue is DateTime d && d >= Picker.MinDate) Picker.Value = d; else if (EditValue is TimeSpan ts) Picker.Value = DateTime.Today + ts; } finally { pickUpdating = false; } }
     }
     public class TimeSpanEdit : TimeEdit
@@ -724,6 +739,9 @@ namespace DevExpress.XtraEditors
         public new RepositoryItemPictureEdit Properties => (RepositoryItemPictureEdit)((BaseEdit)this).Properties;
         public Image Image { get => EditValue as Image ?? (EditValue is byte[] b && b.Length > 0 ? ImageFromBytes(b) : null); set => EditValue = value; }
         public Image SvgImage { get; set; }
+        public event EventHandler ZoomPercentChanged;
+        public event EventHandler<ContextItemClickEventArgs> ContextButtonClick;
+        public void SetZoom(int percent) { Properties.ZoomPercent = percent; ZoomPercentChanged?.Invoke(this, EventArgs.Empty); }
         static Image ImageFromBytes(byte[] b) { try { return Image.FromStream(new System.IO.MemoryStream(b)); } catch { return null; } }
         protected override void UpdateInner()
         {

@@ -176,6 +176,8 @@ namespace DevExpress.XtraGrid
         void OnListChanged(object sender, ListChangedEventArgs e) { if (updateCount == 0) foreach (var v in AllViews()) v.OnDataChanged(); }
         public string DataMember { get; set; } = "";
         public event EventHandler DataSourceChanged;
+        public event EventHandler Load;
+        protected override void OnCreateControl() { base.OnCreateControl(); Load?.Invoke(this, EventArgs.Empty); }
         public BaseView MainView
         {
             get => mainView;
@@ -238,7 +240,7 @@ namespace DevExpress.XtraGrid
 namespace DevExpress.XtraGrid.Registrator
 {
     public class BaseInfoRegistrator { public virtual string ViewName => ""; public virtual BaseView CreateView(GridControl grid) => null; }
-    public class GridInfoRegistrator : BaseInfoRegistrator { public override string ViewName => "GridView"; public override BaseView CreateView(GridControl grid) => new GridView(grid); }
+    public class GridInfoRegistrator : BaseInfoRegistrator { public override string ViewName => "GridView"; public override BaseView CreateView(GridControl grid) => new GridView(grid); public virtual Views.Base.ViewInfo.BaseViewInfo CreateViewInfo(BaseView view) => new Views.Base.ViewInfo.BaseViewInfo(); public virtual Views.Base.Handler.BaseViewHandler CreateHandler(BaseView view) => new Views.Base.Handler.BaseViewHandler(view); }
     public class InfoCollection : List<BaseInfoRegistrator> { }
 }
 

@@ -173,7 +173,7 @@ namespace DevExpress.XtraGrid.Views.Grid
     {
         public GridView() { }
         public GridView(GridControl grid) : base(grid) { }
-        public override string ViewName => "GridView";
+        protected internal override string ViewName => "GridView";
         public GridViewAppearances Appearance { get; } = new GridViewAppearances();
         public GridViewAppearances AppearancePrint { get; } = new GridViewAppearances();
         public GridViewAppearances PaintAppearance => Appearance;
@@ -216,9 +216,11 @@ namespace DevExpress.XtraGrid.Views.Grid
         public event RowCellCustomDrawEventHandler CustomDrawCell;
         public event RowIndicatorCustomDrawEventHandler CustomDrawRowIndicator;
         public event FooterCellCustomDrawEventHandler CustomDrawFooterCell;
-        public event CustomDrawEventHandler CustomDrawFooter;
+        public event EventHandler<Base.RowObjectCustomDrawEventArgs> CustomDrawFooter;
+        public event EventHandler<FormatRuleExpressionEditorEventArgs> FormatRuleExpressionEditorCreated;
+        public event EventHandler<FormatRuleManagerFormEventArgs> FormatRuleManagerFormCreated;
         public event CustomDrawEventHandler CustomDrawEmptyForeground;
-        public event CustomDrawEventHandler CustomDrawFilterPanel;
+        public event EventHandler<Base.CustomDrawObjectEventArgs> CustomDrawFilterPanel;
         public event ColumnHeaderCustomDrawEventHandler CustomDrawColumnHeader;
         public event CustomDrawEventHandler CustomDrawGroupRow;
         public event RowClickEventHandler RowClick;
@@ -411,7 +413,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             return hi;
         }
         public GridHitInfo CalcHitInfo(int x, int y) => CalcHitInfo(new Point(x, y));
-        public BaseViewInfo GetViewInfo() => new GridViewInfo(this);
+        public BaseViewInfo GetViewInfo() => new ViewInfo.GridViewInfo(this);
         public override void MakeRowVisible(int rowHandle, bool invalidate) { var d = Dgv; if (d != null && rowHandle >= 0 && rowHandle < d.RowCount) try { d.FirstDisplayedScrollingRowIndex = rowHandle; } catch { } }
         public bool IsRowVisible(int rowHandle) => IsValidRowHandle(rowHandle) ? true : false;
         public void MakeColumnVisible(GridColumn c) { }
@@ -466,9 +468,12 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridView CreateCopy2() => new GridView();
     }
     public enum VirtualMasterDetailMode2 { }
-    public class GridViewInfo : BaseViewInfo
+    public class FormatRuleExpressionEditorEventArgs : EventArgs { public object Form { get; set; } public object ExpressionEditor { get; set; } }
+    public class FormatRuleManagerFormEventArgs : EventArgs { public Form Form { get; set; } }
+    public class GridViewInfoOld_ : BaseViewInfo
     {
-        public GridViewInfo(GridView v) { View = v; }
+        public virtual int MinRowHeight => 20;
+        public GridViewInfoOld_(GridView v) { View = v; }
         public GridView View { get; }
         public GridRowInfoCollection RowsInfo { get; } = new GridRowInfoCollection();
         public Rectangle ViewRects2 { get; set; }
@@ -484,11 +489,12 @@ namespace DevExpress.XtraGrid.Views.Grid
     public class GridColumnInfoArgs : Utils.Drawing.HeaderObjectInfoArgs { public GridColumn Column { get; set; } }
     public class GridRowInfoCollection : List<GridRowInfo> { }
 }
-namespace DevExpress.XtraGrid.Views.Grid.Customization { public class CustomizationForm : Form { public CustomizationForm(Grid.GridView v) { View = v; } public Grid.GridView View { get; } } }
-namespace DevExpress.XtraGrid.Views.Grid.Handler { public class GridHandler : Base.Handler.BaseViewHandler { public GridHandler(Grid.GridView v) : base(v) { } } }
-namespace DevExpress.XtraGrid.Views.Grid.Drawing { public class GridViewDrawArgs { public Grid.GridViewInfo ViewInfo { get; set; } public GraphicsCache Cache { get; set; } } }
+namespace DevExpress.XtraGrid.Views.Grid.Customization { public class CustomizationForm : Form { public CustomizationForm(Grid.GridView v) { View = v; } public Grid.GridView View { get; } protected virtual void CreateListBox() { } protected virtual XtraEditors.Customization.CustomizationListBoxBase CreateCustomizationListBox() => new XtraEditors.Customization.CustomizationListBoxBase(); } }
+namespace DevExpress.XtraGrid.Views.Grid.Handler { public class GridHandler : Base.Handler.BaseViewHandler { public GridHandler(Grid.GridView v) : base(v) { } protected virtual bool OnKeyDown(KeyEventArgs e) => false; } }
+namespace DevExpress.XtraGrid.Views.Grid.Drawing { public class GridViewDrawArgs { public Grid.ViewInfo.GridViewInfo ViewInfo { get; set; } public GraphicsCache Cache { get; set; } } }
 namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
 {
+    public class GridViewInfo : GridViewInfoOld_ { public GridViewInfo(Grid.GridView v) : base(v) { } }
     public enum GridHitTest { None, Column, ColumnEdge, ColumnFilterButton, ColumnPanel, ColumnButton, Row, RowCell, RowIndicator, RowPreview, RowDetail, RowEdge, Footer, GroupPanel, GroupPanelColumn, EmptyRow, FilterPanel, IndicatorHeaderPanel, VScrollBar, HScrollBar, Band, BandPanel, RowGroupButton, CustomizationForm, FixedLeftDiv, FixedRightDiv, MasterTabPageHeader, RowFooter, ViewCaption, CellButton }
     public class GridHitInfo
     {
@@ -521,6 +527,8 @@ namespace DevExpress.XtraGrid.Menu
     public class GridViewMenu : DXPopupMenu
     {
         public GridViewMenu(Views.Grid.GridView view) { View = view; }
+        protected virtual void CreateItems() { }
+        protected virtual void OnMenuItemClick(object sender, EventArgs e) { }
         public Views.Grid.GridView View { get; }
         public void Init(object info) { }
         public void Show(Point p) => ShowPopup(View?.GridControl?.InnerGrid, p);
@@ -579,8 +587,9 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
     {
         public BandedGridView() { }
         public BandedGridView(GridControl g) : base(g) { }
-        public override string ViewName => "BandedGridView";
+        protected internal override string ViewName => "BandedGridView";
         public GridBandCollection Bands { get; } = new GridBandCollection();
+        public event EventHandler<BandEventArgs> BandWidthChanged;
         public int BandPanelRowHeight { get; set; } = -1;
         public int MinBandPanelRowCount { get; set; } = 1;
         public new BandedGridOptionsView OptionsView2 { get; } = new BandedGridOptionsView();
@@ -588,12 +597,13 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
         public BandedGridColumnCollection2 BandedColumns { get; } = new BandedGridColumnCollection2();
     }
     public class BandedGridColumnCollection2 : List<BandedGridColumn> { }
+    public class BandEventArgs : EventArgs { public BandEventArgs(GridBand b) { Band = b; } public GridBand Band { get; } }
     public class BandedGridOptionsView : Views.Grid.GridOptionsView { }
     public class AdvBandedGridView : BandedGridView
     {
         public AdvBandedGridView() { }
         public AdvBandedGridView(GridControl g) : base(g) { }
-        public override string ViewName => "AdvBandedGridView";
+        protected internal override string ViewName => "AdvBandedGridView";
     }
 }
 namespace DevExpress.XtraGrid.Registrator

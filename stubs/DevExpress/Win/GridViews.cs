@@ -288,7 +288,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public string Name { get; set; } = "";
         public string ViewCaption { get; set; } = "";
         public string LevelName { get; set; } = "";
-        public virtual string ViewName => "BaseView";
+        protected internal virtual string ViewName => "BaseView";
         public BaseView ParentView { get; set; }
         public BaseView SourceView { get; set; }
         public int SourceRowHandle { get; set; } = GridControl.InvalidRowHandle;
@@ -634,7 +634,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public void UnselectRow(int rowHandle) { if (selected.Remove(rowHandle)) OnSelectionChanged(CollectionChangeAction.Remove, rowHandle); }
         public void SelectRows(int start, int end) { for (int i = Math.Min(start, end); i <= Math.Max(start, end); i++) if (IsValidRowHandle(i) && !selected.Contains(i)) selected.Add(i); OnSelectionChanged(CollectionChangeAction.Refresh, -1); }
         public void SelectRange(int start, int end) => SelectRows(start, end);
-        public void ClearSelection() { selected.Clear(); OnSelectionChanged(CollectionChangeAction.Refresh, -1); }
+        public virtual void ClearSelection() { selected.Clear(); OnSelectionChanged(CollectionChangeAction.Refresh, -1); }
         public virtual void SelectAll() { selected.Clear(); for (int i = 0; i < shown.Count; i++) selected.Add(i); OnSelectionChanged(CollectionChangeAction.Refresh, -1); }
         public bool IsRowSelected(int rowHandle) => OptionsSelection.MultiSelect ? selected.Contains(rowHandle) : rowHandle == focusedRowHandle;
         public void BeginSelection() { selectionLock++; }
@@ -770,6 +770,8 @@ namespace DevExpress.XtraGrid.Views.Base
         public int Count => IsEmpty ? 0 : 1;
     }
     public class BaseViewInfo { public Rectangle Bounds { get; set; } }
+    public class CustomDrawObjectEventArgs : EventArgs { public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public bool Handled { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public Utils.Drawing.ObjectInfoArgs Info { get; set; } public void DefaultDraw() { } }
+    public class RowObjectCustomDrawEventArgs : CustomDrawObjectEventArgs { public int RowHandle { get; set; } }
 }
 namespace DevExpress.XtraGrid.Views.Base.Handler { public class BaseViewHandler { public BaseViewHandler(Base.BaseView v) { } } }
 namespace DevExpress.XtraGrid.Views.Base.ViewInfo { public class BaseViewInfo : Base.BaseViewInfo { } }

@@ -111,6 +111,13 @@ namespace DevExpress.XtraLayout
         public bool ShowInCustomizationForm { get; set; } = true;
         public bool AllowDrag2 { get; set; }
         public bool IsInitialized => Owner != null;
+        public event EventHandler Click;
+        public event EventHandler DoubleClick;
+        public event MouseEventHandler MouseDown;
+        public event MouseEventHandler MouseUp;
+        internal void RaiseClick() => Click?.Invoke(this, EventArgs.Empty);
+        internal void RaiseDoubleClick() => DoubleClick?.Invoke(this, EventArgs.Empty);
+        internal void RaiseMouseDown(MouseEventArgs e) => MouseDown?.Invoke(this, e);
         public LayoutControlGroup Parent { get; internal set; }
         public LayoutControl Owner { get; internal set; }
         public virtual bool IsGroup => false;
@@ -447,7 +454,7 @@ namespace DevExpress.XtraLayout
                         var showText = vis && ci.TextVisible && !string.IsNullOrEmpty(ci.Text);
                         if (showText)
                         {
-                            if (ci.label == null) { ci.label = new Label { AutoSize = false, TextAlign = System.Drawing.ContentAlignment.MiddleLeft, BackColor = Color.Transparent }; ci.label.Click += (s, e) => ci.Control?.Focus(); }
+                            if (ci.label == null) { ci.label = new Label { AutoSize = false, TextAlign = System.Drawing.ContentAlignment.MiddleLeft, BackColor = Color.Transparent }; ci.label.Click += (s, e) => { ci.RaiseClick(); ci.Control?.Focus(); }; ci.label.DoubleClick += (s, e) => ci.RaiseDoubleClick(); ci.label.MouseDown += (s, e) => ci.RaiseMouseDown(e); }
                             var lbl = ci.label;
                             lbl.Text = ci.Text;
                             if (ci.AppearanceItemCaption.Options.UseFont) lbl.Font = ci.AppearanceItemCaption.Font;

@@ -122,7 +122,9 @@ namespace DevExpress.XtraEditors.DXErrorProvider
         public object DataSource { get; set; }
         public string DataMember { get; set; }
         public void SetError(Control c, string errorText) => SetError(c, errorText, string.IsNullOrEmpty(errorText) ? ErrorType.None : ErrorType.Default);
-        public void SetError(Control c, string errorText, ErrorType errorType) { if (c == null) return; errors[c] = new ErrorInfo(errorText ?? "", errorType); inner.SetError(c, errorText ?? ""); }
+        public void SetError(Control c, string errorText, ErrorType errorType) { if (c == null) return; SetErrorInfo(c, errorText, errorType); }
+        protected virtual void SetErrorInfo(Control control, string errorText, ErrorType errorType) { errors[control] = new ErrorInfo(errorText ?? "", errorType); SetControlError(control, errorText, errorType); }
+        protected virtual void SetControlError(Control control, string errorText, ErrorType errorType) { inner.SetError(control, errorText ?? ""); }
         public string GetError(Control c) => c != null && errors.TryGetValue(c, out var e) ? e.ErrorText : "";
         public ErrorType GetErrorType(Control c) => c != null && errors.TryGetValue(c, out var e) ? e.ErrorType : ErrorType.None;
         public bool HasErrors => errors.Values.Any(e => !string.IsNullOrEmpty(e.ErrorText));
@@ -199,7 +201,7 @@ namespace DevExpress.XtraEditors.DXErrorProvider
         public ValidationMode ValidationMode { get; set; }
         public event ValidationFailedEventHandler ValidationFailed;
         public event ValidationSucceededEventHandler ValidationSucceeded;
-        public void SetValidationRule(Control c, ValidationRuleBase rule) { if (c == null) return; if (rule == null) rules.Remove(c); else rules[c] = rule; }
+        public virtual void SetValidationRule(Control c, ValidationRuleBase rule) { if (c == null) return; if (rule == null) rules.Remove(c); else rules[c] = rule; }
         public ValidationRuleBase GetValidationRule(Control c) => c != null && rules.TryGetValue(c, out var r) ? r : null;
         public bool Validate() { bool ok = true; foreach (var c in rules.Keys.ToList()) ok &= Validate(c); return ok; }
         public bool Validate(Control c)
@@ -448,7 +450,7 @@ namespace DevExpress.Data
 {
     public interface IDataColumnInfo { string Caption { get; } List<IDataColumnInfo> Columns { get; } DataControllerBase Controller { get; } string FieldName { get; } Type FieldType { get; } string Name { get; } string UnboundExpression { get; } }
     public class DataControllerBase { }
-    public class ServerModeDataController : BaseGridController { }
+    public class ServerModeDataController : BaseGridController { public virtual void PopulateColumns() { } }
     public class NotifyingCollectionChangedEventArgs : EventArgs { }
     public class NotifyingCollectionBeforeItemAddedEventArgs : EventArgs { public object Item { get; set; } public bool Cancel { get; set; } }
 }
@@ -457,12 +459,12 @@ namespace DevExpress.XtraGrid.Views.WinExplorer
     public enum WinExplorerViewStyle { Default, ExtraLarge, Large, Medium, Small, Tiles, List, Content }
     public class WinExplorerViewColumns { public Columns.GridColumn TextColumn { get; set; } public Columns.GridColumn DescriptionColumn { get; set; } public Columns.GridColumn CheckBoxColumn { get; set; } public Columns.GridColumn ExtraLargeImageColumn { get; set; } public Columns.GridColumn LargeImageColumn { get; set; } public Columns.GridColumn MediumImageColumn { get; set; } public Columns.GridColumn SmallImageColumn { get; set; } public Columns.GridColumn GroupColumn { get; set; } }
     public class WinExplorerViewOptionsView { public WinExplorerViewStyle Style { get; set; } public bool ShowCheckBoxes { get; set; } public bool ShowExpandCollapseButtons { get; set; } public bool ShowViewCaption { get; set; } public bool DrawCheckedItemsAsSelected { get; set; } }
-    public class WinExplorerView : Base.ColumnView { public override string ViewName => "WinExplorerView"; public WinExplorerViewColumns ColumnSet { get; } = new WinExplorerViewColumns(); public WinExplorerViewOptionsView OptionsViewStyles2 { get; } = new WinExplorerViewOptionsView(); public WinExplorerViewOptionsView OptionsView { get; } = new WinExplorerViewOptionsView(); public WinExplorerViewHitInfo CalcHitInfo(Point p) => new WinExplorerViewHitInfo(); }
+    public class WinExplorerView : Base.ColumnView { protected internal override string ViewName => "WinExplorerView"; public WinExplorerViewColumns ColumnSet { get; } = new WinExplorerViewColumns(); public WinExplorerViewOptionsView OptionsViewStyles2 { get; } = new WinExplorerViewOptionsView(); public WinExplorerViewOptionsView OptionsView { get; } = new WinExplorerViewOptionsView(); public WinExplorerViewHitInfo CalcHitInfo(Point p) => new WinExplorerViewHitInfo(); }
     public class WinExplorerViewHitInfo { public int RowHandle { get; set; } = GridControl.InvalidRowHandle; public bool InItem => RowHandle >= 0; }
 }
 namespace DevExpress.XtraGrid.Views.WinExplorer.ViewInfo { public class WinExplorerViewInfo { } }
-namespace DevExpress.XtraGrid.Views.Card { public class CardView : Base.ColumnView { public override string ViewName => "CardView"; } }
-namespace DevExpress.XtraGrid.Views.Layout { public class LayoutView : Base.ColumnView { public override string ViewName => "LayoutView"; } }
+namespace DevExpress.XtraGrid.Views.Card { public class CardView : Base.ColumnView { protected internal override string ViewName => "CardView"; } }
+namespace DevExpress.XtraGrid.Views.Layout { public class LayoutView : Base.ColumnView { protected internal override string ViewName => "LayoutView"; } }
 namespace DevExpress.XtraGrid.Views.Printing { public class GridViewPrintInfo { } }
 namespace DevExpress.XtraGrid.Views.BandedGrid.ViewInfo { public class BandedGridHitInfo : Grid.ViewInfo.GridHitInfo { } }
 namespace DevExpress.XtraGrid.Views.BandedGrid.Customization { public class BandedCustomizationForm : Grid.Customization.CustomizationForm { public BandedCustomizationForm(Grid.GridView v) : base(v) { } } }
@@ -470,3 +472,14 @@ namespace DevExpress.XtraGrid.Blending { public class XtraGridBlending : Compone
 namespace DevExpress.XtraGrid.Drawing { public class GridPainter { } }
 namespace DevExpress.XtraGrid.Designer { }
 namespace DevExpress.XtraBars.Docking2010.Views.Widget { }
+
+namespace DevExpress.Utils.Menu
+{
+    /// <summary>The default menu manager: shows a DXPopupMenu as a context menu.</summary>
+    public class StandardExMenuManager : IDXMenuManager { public void ShowPopupMenu(DXPopupMenu menu, Control control, Point pos) => menu?.ShowPopup(control, pos); }
+}
+namespace DevExpress.Compression
+{
+    public class ProgressEventArgs : EventArgs { public ProgressEventArgs(double progress) { Progress = progress; } public double Progress { get; } public bool CanContinue { get; set; } = true; }
+    public delegate void ProgressEventHandler(object sender, ProgressEventArgs e);
+}

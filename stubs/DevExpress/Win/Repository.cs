@@ -220,6 +220,7 @@ namespace DevExpress.XtraEditors.Repository
         public bool CycleOnDblClick { get; set; }
         public bool UseCtrlScroll { get; set; }
         public event ListBoxDrawItemEventHandler DrawItem;
+        protected virtual void RaiseDropDownCustomDrawItem(ListBoxDrawItemEventArgs e) => DrawItem?.Invoke(this, e);
         public event CustomItemDisplayTextEventHandler CustomItemDisplayText;
         public override BaseEdit CreateEditor() => new ComboBoxEdit();
         public override void Assign(RepositoryItem item)
@@ -547,7 +548,7 @@ namespace DevExpress.XtraEditors.Repository
         }
     }
     public enum EditValueTypeCollection { CSV, List }
-    public class RepositoryItemColorEdit : RepositoryItemPopupBase { public bool ShowSystemColors { get; set; } = true; public bool ShowWebColors { get; set; } = true; public bool StoreColorAsInteger { get; set; } }
+    public class RepositoryItemColorEdit : RepositoryItemPopupBase { public event EventHandler ColorChanged; internal void RaiseColorChanged(object s) => ColorChanged?.Invoke(s, EventArgs.Empty); public bool ShowSystemColors { get; set; } = true; public bool ShowWebColors { get; set; } = true; public bool StoreColorAsInteger { get; set; } }
     public class RepositoryItemColorPickEdit : RepositoryItemColorEdit { public Color AutomaticColor { get; set; } public bool ShowMoreColorsButton { get; set; } public override BaseEdit CreateEditor() => new ColorPickEdit(); }
     public class RepositoryItemFontEdit : RepositoryItemComboBox { }
     public class RepositoryItemBaseProgressBar : RepositoryItem

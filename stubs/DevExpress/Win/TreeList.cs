@@ -194,6 +194,8 @@ namespace DevExpress.XtraTreeList
         public bool IsPrintingAvailable => false;
         public TreeListColumn FocusedColumn { get; set; }
         public object MenuManager { get; set; }
+        public event EventHandler Load;
+        protected override void OnCreateControl() { base.OnCreateControl(); Load?.Invoke(this, EventArgs.Empty); }
         public event FocusedNodeChangedEventHandler FocusedNodeChanged;
         public event BeforeFocusNodeEventHandler BeforeFocusNode;
         public event BeforeExpandEventHandler BeforeExpand;

@@ -1,0 +1,23 @@
+''' <summary>
+''' What a detail (edit) form is opened with: the object or its type, the edit mode, the unit of work and whether
+''' the form commits it, the window framework and the grid/parent it was opened from.
+''' </summary>
+Public Class EditDetailParametre
+    Public EditObject As XPObjectBase
+    Public EditObjectType As Type
+    Public EditMod As EditMod = EditMod.Oprava
+    Public AplikaciaWin As AplikaciaWin
+    Public Uow As UnitOfWorkSun
+    Public UseMyUow As Boolean
+    Public Commit As Boolean = True
+    Public PanelGrid As uPanelGrid
+    Public ParentObject As Object
+    Public ParentControl As Object
+    Public DetailMember As String
+    Public PomocnyObjekt As Object
+    Public PomocnyPColumn As String
+    Public TypEditForm As Type
+    Public FormParam As FormParam
+    Public Import As Boolean
+    Public Export As Boolean
+End Class

@@ -1,0 +1,266 @@
+Imports DevExpress.XtraEditors
+
+''' <summary>
+''' Base of the framework's detail (edit) forms. It is opened with an EditDetailParametre: it takes (or creates,
+''' for a new record) the edited object in the unit of work, binds the derived form's editors to the object's
+''' properties (BindXpo*), and saves through its Save/Close buttons: BeforeSave may stop it, the object is
+''' validated, the unit of work is committed when the form owns the commit, and AfterSave is raised.
+''' </summary>
+Public Class _frmEditDetail
+    Inherits bXtraForm
+
+    Public Event AfterSave()
+    Public Event BeforeEditObjectSave(ByRef zrusit As Boolean)
+
+    Protected EDP As EditDetailParametre
+    Private _editObject As XPObjectObneDor
+    Private _uow As UnitOfWorkSun
+    Private _editMod As EditMod = EditMod.Oprava
+    Private _readOnly As Boolean
+
+    Protected WithEvents PanelTlacidla As Panel
+    Public WithEvents BSimpleButtonUlozit As bSimpleButton
+    Public WithEvents BSimpleButtonZrusit As bSimpleButton
+
+    Public Sub New()
+        MyBase.New()
+        VytvorTlacidla()
+    End Sub
+
+    Public Sub New(lEDP As EditDetailParametre)
+        MyBase.New()
+        EDP = If(lEDP, New EditDetailParametre)
+        If EDP.AplikaciaWin IsNot Nothing Then
+            AplikaciaWin = EDP.AplikaciaWin
+            AplikaciaData = EDP.AplikaciaWin.AplikaciaData
+        End If
+        _editMod = EDP.EditMod
+        FormEditMod = _editMod
+        oPomocnyObjekt = EDP.PomocnyObjekt
+        _uow = EDP.Uow
+        If _uow Is Nothing AndAlso EDP.EditObject IsNot Nothing Then _uow = TryCast(EDP.EditObject.Session, UnitOfWorkSun)
+        If _uow Is Nothing AndAlso AplikaciaData IsNot Nothing Then _uow = New UnitOfWorkSun(AplikaciaData)
+        Select Case _editMod
+            Case EditMod.Novy
+                Dim typ As Type = If(EDP.EditObjectType, EDP.EditObject?.GetType())
+                _editObject = CType(Activator.CreateInstance(typ, New Object() {_uow}), XPObjectObneDor)
+            Case EditMod.Kopia
+                _editObject = CType(Activator.CreateInstance(EDP.EditObject.GetType(), New Object() {_uow}), XPObjectObneDor)
+                KopirujHodnoty(CType(_uow.GetObjectByKey(EDP.EditObject.GetType(), EDP.EditObject.Session.GetKeyValue(EDP.EditObject)), XPObjectObneDor), _editObject)
+            Case Else
+                If EDP.EditObject IsNot Nothing Then
+                    If EDP.EditObject.Session Is _uow Then
+                        _editObject = CType(EDP.EditObject, XPObjectObneDor)
+                    Else
+                        _editObject = CType(_uow.GetObjectByKey(EDP.EditObject.GetType(), EDP.EditObject.Session.GetKeyValue(EDP.EditObject)), XPObjectObneDor)
+                    End If
+                End If
+        End Select
+        _readOnly = (_editMod = EditMod.Prezeranie)
+        VytvorTlacidla()
+    End Sub
+
+    Private Shared Sub KopirujHodnoty(zdroj As XPObjectObneDor, ciel As XPObjectObneDor)
+        If zdroj Is Nothing Then Return
+        For Each m In zdroj.ClassInfo.PersistentProperties
+            Dim mi = CType(m, DevExpress.Xpo.Metadata.XPMemberInfo)
+            If mi.IsKey OrElse mi.IsReadOnly Then Continue For
+            mi.SetValue(ciel, mi.GetValue(zdroj))
+        Next
+    End Sub
+
+    Private Sub VytvorTlacidla()
+        If PanelTlacidla IsNot Nothing Then Return
+        PanelTlacidla = New Panel With {.Dock = DockStyle.Bottom, .Height = 34}
+        BSimpleButtonUlozit = New bSimpleButton With {.Text = "Uložiť", .Width = 90, .Height = 24, .Top = 5, .Anchor = AnchorStyles.Top Or AnchorStyles.Right, .Name = "BSimpleButtonUlozit"}
+        BSimpleButtonZrusit = New bSimpleButton With {.Text = "Zrušiť", .Width = 90, .Height = 24, .Top = 5, .Anchor = AnchorStyles.Top Or AnchorStyles.Right, .Name = "BSimpleButtonZrusit"}
+        PanelTlacidla.Controls.Add(BSimpleButtonUlozit)
+        PanelTlacidla.Controls.Add(BSimpleButtonZrusit)
+        AddHandler PanelTlacidla.Resize, Sub()
+                                             BSimpleButtonZrusit.Left = PanelTlacidla.Width - 96
+                                             BSimpleButtonUlozit.Left = PanelTlacidla.Width - 192
+                                         End Sub
+        Controls.Add(PanelTlacidla)
+        CancelButton = BSimpleButtonZrusit
+    End Sub
+
+    ''' <summary>The edited object.</summary>
+    Public Property EditObject As XPObjectObneDor
+        Get
+            Return _editObject
+        End Get
+        Set(value As XPObjectObneDor)
+            _editObject = value
+        End Set
+    End Property
+
+    Public Property EditMod As EditMod
+        Get
+            Return _editMod
+        End Get
+        Set(value As EditMod)
+            _editMod = value
+        End Set
+    End Property
+
+    ''' <summary>The unit of work the object is edited in.</summary>
+    Public ReadOnly Property EditUnitOfWork As UnitOfWorkSun
+        Get
+            Return _uow
+        End Get
+    End Property
+
+    Public ReadOnly Property PanelGridParent As uPanelGrid
+        Get
+            Return EDP?.PanelGrid
+        End Get
+    End Property
+
+    Public ReadOnly Property ParentObject As Object
+        Get
+            Return EDP?.ParentObject
+        End Get
+    End Property
+
+    ''' <summary>Runs once the form has loaded, before it is shown.</summary>
+    Public Overridable Sub FormLoad()
+    End Sub
+
+    ''' <summary>Lets a form build its child panels.</summary>
+    Public Overridable Sub InitPanels()
+    End Sub
+
+    ''' <summary>Asked before saving; VratFalse stops the save.</summary>
+    Public Overridable Function BeforeSave(ByVal TypSave As SavedType) As OdpovedPredSaved
+        Return OdpovedPredSaved.Pokracuj
+    End Function
+
+    Private Sub _frmEditDetail_Load(sender As Object, e As EventArgs) Handles Me.Load
+        InitPanels()
+        FormLoad()
+        If _readOnly Then ZakazOpravuNovy(False, False)
+    End Sub
+
+    ''' <summary>Saves the object: True when it was stored.</summary>
+    Public Overridable Function Uloz(ByVal TypSave As SavedType) As Boolean
+        ActiveControlValidate()
+        If BeforeSave(TypSave) = OdpovedPredSaved.VratFalse Then Return False
+        Dim zrusit As Boolean = False
+        RaiseEvent BeforeEditObjectSave(zrusit)
+        If zrusit Then Return False
+        If _editObject IsNot Nothing AndAlso Not ValidaciaEditObjektu(_editObject) Then Return False
+        _editObject?.Save()
+        If EDP Is Nothing OrElse EDP.Commit Then _uow?.CommitChanges()
+        RaiseEvent AfterSave()
+        Return True
+    End Function
+
+    Private Sub BSimpleButtonUlozit_Click(sender As Object, e As EventArgs) Handles BSimpleButtonUlozit.Click
+        If Uloz(SavedType.SaveAndClose) Then
+            DialogResult = DialogResult.OK
+            If Not Modal Then Close()
+        End If
+    End Sub
+
+    Private Sub BSimpleButtonZrusit_Click(sender As Object, e As EventArgs) Handles BSimpleButtonZrusit.Click
+        If EDP Is Nothing OrElse EDP.Commit Then _uow?.RollbackTransaction()
+        DialogResult = DialogResult.Cancel
+        If Not Modal Then Close()
+    End Sub
+
+    ''' <summary>Blocks editing: every editor of the form becomes read-only (and the save button off).</summary>
+    Public Sub ZakazOpravuNovy(ByVal novy As Boolean, ByVal povolitUlozenie As Boolean)
+        _readOnly = True
+        ZakazEditory(Me)
+        BSimpleButtonUlozit.Enabled = povolitUlozenie
+    End Sub
+
+    Private Sub ZakazEditory(c As Control)
+        For Each ch As Control In c.Controls
+            If TypeOf ch Is BaseEdit Then
+                CType(ch, BaseEdit).Properties.ReadOnly = True
+            Else
+                ZakazEditory(ch)
+            End If
+        Next
+    End Sub
+
+    Private Function Zdroj(ByRef vlastnost As String) As Object
+        ' A path "A.B" binds to B of the object held in A.
+        Dim obj As Object = _editObject
+        Dim casti = vlastnost.Split("."c)
+        For i = 0 To casti.Length - 2
+            If obj Is Nothing Then Exit For
+            obj = CallByName(obj, casti(i), CallType.Get)
+        Next
+        vlastnost = casti(casti.Length - 1)
+        Return obj
+    End Function
+
+    Private Sub Naviaz(ctrl As Control, vlastnostCtrl As String, vlastnost As String)
+        If ctrl Is Nothing OrElse _editObject Is Nothing Then Return
+        Dim clen As String = vlastnost.TrimEnd("!"c)
+        Dim obj = Zdroj(clen)
+        If obj Is Nothing Then Return
+        ctrl.DataBindings.Clear()
+        Dim b As New Binding(vlastnostCtrl, obj, clen, True, DataSourceUpdateMode.OnPropertyChanged)
+        b.NullValue = Nothing
+        ctrl.DataBindings.Add(b)
+        If _readOnly AndAlso TypeOf ctrl Is BaseEdit Then CType(ctrl, BaseEdit).Properties.ReadOnly = True
+    End Sub
+
+    ''' <summary>Binds a text-like editor's EditValue to a property of the object.</summary>
+    Public Sub BindXpoTextEdit(ByVal ctrl As BaseEdit, ByVal vlastnost As String)
+        Naviaz(ctrl, "EditValue", vlastnost)
+    End Sub
+
+    Public Sub BindXpoCheckEdit(ByVal ctrl As BaseEdit, ByVal vlastnost As String)
+        Naviaz(ctrl, "EditValue", vlastnost)
+    End Sub
+
+    Public Sub BindXpoColorEdit(ByVal ctrl As BaseEdit, ByVal vlastnost As String)
+        Naviaz(ctrl, "EditValue", vlastnost)
+    End Sub
+
+    ''' <summary>Binds a lookup: its rows come from zdrojDat (a collection), its shown text from zobrazit; a member
+    ''' ending in "!" holds the chosen row itself.</summary>
+    Public Sub BindXpoLookup(ByVal ctrl As LookUpEditBase, ByVal zobrazit As String, ByVal zdrojDat As Object, ByVal vlastnost As String, ByVal stlpce As String())
+        If zdrojDat IsNot Nothing Then ctrl.Properties.DataSource = zdrojDat
+        ctrl.Properties.DisplayMember = zobrazit
+        ctrl.Properties.ValueMember = If(vlastnost.EndsWith("!"), "", zobrazit)
+        If TypeOf ctrl.Properties Is DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit AndAlso stlpce IsNot Nothing Then
+            Dim p = CType(ctrl.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+            p.Columns.Clear()
+            For Each s In stlpce
+                p.Columns.Add(New DevExpress.XtraEditors.Controls.LookUpColumnInfo(s))
+            Next
+        End If
+        Naviaz(ctrl, "EditValue", vlastnost)
+    End Sub
+
+    Public Sub BindXpoToGridLookup(ByVal ctrl As LookUpEditBase, ByVal zobrazit As String, ByVal zdrojDat As Object, ByVal vlastnost As String, ByVal stlpce As String())
+        BindXpoLookup(ctrl, zobrazit, zdrojDat, vlastnost, stlpce)
+    End Sub
+
+    ''' <summary>Binds an image combo to an enum property: its items are the enum's members.</summary>
+    Public Sub BindImageComboBoxEditEnum(ByVal ctrl As ImageComboBoxEdit, ByVal typEnum As Type, ByVal vlastnost As String, Optional ByVal pridatPrazdny As Boolean = True)
+        ctrl.Properties.Items.Clear()
+        ctrl.Properties.Items.AddEnum(typEnum)
+        Naviaz(ctrl, "EditValue", vlastnost)
+    End Sub
+
+    Public Sub BindImageComboBoxEditEnum(ByVal ctrl As LookUpEditBase, ByVal typEnum As Type, ByVal vlastnost As String, Optional ByVal pridatPrazdny As Boolean = True)
+        Dim hodnoty As New List(Of KeyValuePair(Of Object, String))
+        For Each v In [Enum].GetValues(typEnum)
+            hodnoty.Add(New KeyValuePair(Of Object, String)(v, v.ToString()))
+        Next
+        ctrl.Properties.DataSource = hodnoty
+        ctrl.Properties.DisplayMember = "Value"
+        ctrl.Properties.ValueMember = "Key"
+        Naviaz(ctrl, "EditValue", vlastnost)
+    End Sub
+
+    Public Sub BindCheckedComboBox(ByVal ctrl As CheckedComboBoxEdit, ByVal vlastnost As String)
+        Naviaz(ctrl, "EditValue", vlastnost)
+    End Sub
+End Class
