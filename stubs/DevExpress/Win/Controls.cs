@@ -86,18 +86,18 @@ namespace DevExpress.XtraEditors.Controls
                 if (!string.IsNullOrEmpty(Caption)) return Caption;
                 switch (Kind)
                 {
-                    case ButtonPredefines.Ellipsis: return "…";
-                    case ButtonPredefines.Combo: case ButtonPredefines.DropDown: return "▾";
+                    case ButtonPredefines.Ellipsis: return "...";
+                    case ButtonPredefines.Combo: case ButtonPredefines.DropDown: return "v";
                     case ButtonPredefines.Plus: return "+";
                     case ButtonPredefines.Minus: return "-";
-                    case ButtonPredefines.Delete: case ButtonPredefines.Clear: case ButtonPredefines.Close: return "×";
+                    case ButtonPredefines.Delete: case ButtonPredefines.Clear: case ButtonPredefines.Close: return "x";
                     case ButtonPredefines.Search: return "?";
                     case ButtonPredefines.OK: return "OK";
-                    case ButtonPredefines.Up: case ButtonPredefines.SpinUp: return "▴";
-                    case ButtonPredefines.Down: case ButtonPredefines.SpinDown: return "▾";
-                    case ButtonPredefines.Left: case ButtonPredefines.SpinLeft: return "◂";
-                    case ButtonPredefines.Right: case ButtonPredefines.SpinRight: return "▸";
-                    case ButtonPredefines.OpenText: return "…";
+                    case ButtonPredefines.Up: case ButtonPredefines.SpinUp: return "^";
+                    case ButtonPredefines.Down: case ButtonPredefines.SpinDown: return "v";
+                    case ButtonPredefines.Left: case ButtonPredefines.SpinLeft: return "<";
+                    case ButtonPredefines.Right: case ButtonPredefines.SpinRight: return ">";
+                    case ButtonPredefines.OpenText: return "...";
                 }
                 return "";
             }

@@ -331,7 +331,7 @@ namespace DevExpress.XtraEditors
             foreach (EditorButton b in Properties.Buttons)
             {
                 var eb = b;
-                var btn = new Button { Text = eb.ShownText, Image = eb.Image, Width = eb.Width > 0 ? eb.Width : 20, Height = 18, Margin = Padding.Empty, Visible = eb.Visible, Enabled = eb.Enabled, Tag = eb, FlatStyle = FlatStyle.Flat };
+                var btn = new Button { Text = eb.ShownText, Image = eb.Image, Width = eb.Width > 0 ? eb.Width : 24, Height = 20, Margin = Padding.Empty, Padding = Padding.Empty, Visible = eb.Visible, Enabled = eb.Enabled, Tag = eb, FlatStyle = FlatStyle.System, TextAlign = ContentAlignment.MiddleCenter, Font = new Font(SystemFonts.DefaultFont.FontFamily, 7f) };
                 btn.Click += (s, e) => PerformClick(eb);
                 eb.Changed += (s, e) => { btn.Text = eb.ShownText; btn.Visible = eb.Visible; btn.Enabled = eb.Enabled; btn.Image = eb.Image; };
                 buttonPanel.Controls.Add(btn);
@@ -647,7 +647,8 @@ namespace DevExpress.XtraEditors
                 Num.Increment = p.Increment;
                 var f = p.DisplayFormat.FormatString ?? "";
                 var dot = f.IndexOf('.');
-                Num.DecimalPlaces = p.IsFloatValue ? (dot >= 0 ? f.Length - dot - 1 : (f.StartsWith("n") || f.StartsWith("N") || f.StartsWith("f") || f.StartsWith("F")) && f.Length > 1 && char.IsDigit(f[1]) ? f[1] - '0' : 2) : 0;
+                var frac = decimal.GetBits(Value)[3] >> 16 & 0xFF;
+                Num.DecimalPlaces = p.IsFloatValue ? (dot >= 0 ? f.Length - dot - 1 : (f.StartsWith("n") || f.StartsWith("N") || f.StartsWith("f") || f.StartsWith("F")) && f.Length > 1 && char.IsDigit(f[1]) ? f[1] - '0' : Math.Min(frac, 6)) : 0;
                 var v = Value;
                 if (v < Num.Minimum) v = Num.Minimum; if (v > Num.Maximum) v = Num.Maximum;
                 Num.Value = v;
