@@ -80,29 +80,29 @@ Partial Class bMDIMain
     Friend WithEvents BarButtonItem2 As BarButtonItem
 
     ' # Premenné spustenia#
-    Public lListenForm As SQLMonitorForm
-    Public KontrolaVerzie As AktualizaciaZWebu
-    Private NovaVerzia As WebVerzia
+    ' (declared in another part of bMDIMain) Public lListenForm As SQLMonitorForm
+    ' (declared in another part of bMDIMain) Public KontrolaVerzie As AktualizaciaZWebu
+    ' (declared in another part of bMDIMain) Private NovaVerzia As WebVerzia
 
     Public Splash As Form
 
-    Public ShowProgressForm As Boolean
+    ' (declared in another part of bMDIMain) Public ShowProgressForm As Boolean
 
     ''' <summary>
     ''' Stays Nothing until it is assigned, so callers must create it before appending.
     ''' </summary>
     Public ZoznamChyb As StringBuilder
-    Public Problem As Boolean
-    Public MenuText As String
+    ' (declared in another part of bMDIMain) Public Problem As Boolean
+    ' (declared in another part of bMDIMain) Public MenuText As String
     ''' <summary>
     ''' Boolean fields start as False, so this and CloseButtonIsSilentMode are off until set
     ''' explicitly.
     ''' </summary>
-    Public VynutenyKoniecApp As Boolean
-    Public CloseButtonIsSilentMode As Boolean
+    ' (declared in another part of bMDIMain) Public VynutenyKoniecApp As Boolean
+    ' (declared in another part of bMDIMain) Public CloseButtonIsSilentMode As Boolean
 
     ' Pomocka na uchovanie posledne klikient polorky v menu aplikacie
-    Public LastClickedBar As Dictionary(Of String, String)
+    ' (declared in another part of bMDIMain) Public LastClickedBar As Dictionary(Of String, String)
     Public MenuMain As MenuMain
     Public ResetMenuLayout As Boolean
     Public VymazTVLayout As Boolean
@@ -131,7 +131,7 @@ Partial Class bMDIMain
     Public AplikaciaAktivna As Boolean
     Public vyvolavacrocne As Boolean
 
-    Private _akeDemo As ObneDor.Fw.Base.eAplikaciaTyp
+    ' (declared in another part of bMDIMain) Private _akeDemo As ObneDor.Fw.Base.eAplikaciaTyp
     Private ZoznamSuborov As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
     Public NavBarClick As Boolean
     Public KlickaNoNavbar As Boolean
@@ -150,14 +150,14 @@ Partial Class bMDIMain
     ''' akyBolStav until they are assigned.
     ''' </summary>
     Private povodneWindowState As FormWindowState
-    Private _InfoFloatWindowParam As InfoWindPram
+    ' (declared in another part of bMDIMain) Private _InfoFloatWindowParam As InfoWindPram
     Private zapamatasflijsd As Integer
-    Private schovane As Integer
+    ' (declared in another part of bMDIMain) Private schovane As Integer
     ''' <summary>
     ''' This timer is not declared WithEvents, so a Handles clause cannot bind to it. Its Tick
     ''' handler must be attached with AddHandler and detached again when the timer is replaced.
     ''' </summary>
-    Public SilentModeTimer As System.Windows.Forms.Timer
+    ' (declared in another part of bMDIMain) Public SilentModeTimer As System.Windows.Forms.Timer
     Public akyBolStav As FormWindowState
     Private aktualnaPage As DevExpress.XtraTabbedMdi.XtraMdiTabPage
     Public BarToolCrmVarManager As DevExpress.XtraBars.BarManager

@@ -15,18 +15,18 @@ Imports DevExpress.Utils
 Partial Public Class bMDIMain
     Inherits bXtraForm
 
-    Public lListenForm As SQLMonitorForm
-    Public KontrolaVerzie As AktualizaciaZWebu
-    Private NovaVerzia As WebVerzia
+    ' (declared in another part of bMDIMain) Public lListenForm As SQLMonitorForm
+    ' (declared in another part of bMDIMain) Public KontrolaVerzie As AktualizaciaZWebu
+    ' (declared in another part of bMDIMain) Private NovaVerzia As WebVerzia
 
-    Public MenuText As String
-    Public Shared NavBarExpanded As Dictionary(Of String, Boolean)
-    Public LastClickedBar As Dictionary(Of String, String)
+    ' (declared in another part of bMDIMain) Public MenuText As String
+    ' (declared in another part of bMDIMain) Public Shared NavBarExpanded As Dictionary(Of String, Boolean)
+    ' (declared in another part of bMDIMain) Public LastClickedBar As Dictionary(Of String, String)
 
-    Friend WithEvents BackgroundWorkerAktualizacia As System.ComponentModel.BackgroundWorker
-    Public WithEvents BarManagerMdi As bBarManager
-    Friend WithEvents ToolStripMenuItemOtvoritHlavneOkno As ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItemSkrytHlavneOkno As ToolStripMenuItem
+    ' (declared in another part of bMDIMain) Friend WithEvents BackgroundWorkerAktualizacia As System.ComponentModel.BackgroundWorker
+    ' (declared in another part of bMDIMain) Public WithEvents BarManagerMdi As bBarManager
+    ' (declared in another part of bMDIMain) Friend WithEvents ToolStripMenuItemOtvoritHlavneOkno As ToolStripMenuItem
+    ' (declared in another part of bMDIMain) Friend WithEvents ToolStripMenuItemSkrytHlavneOkno As ToolStripMenuItem
 
     ''' <summary>
     ''' Reads two per-user files named after the login name: the expanded state from Cesta and the
@@ -219,7 +219,7 @@ Partial Public Class bMDIMain
 
     End Sub
 
-    Public WithEvents NotifyIconSilentMode As NotifyIcon
+    ' (declared in another part of bMDIMain) Public WithEvents NotifyIconSilentMode As NotifyIcon
     Private Sub ToolStripMenuItemKoniec_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemKoniec.Click
         AplikaciaWin.Koniec(False)
     End Sub
@@ -400,7 +400,7 @@ Partial Public Class bMDIMain
 
     End Sub
 
-    Public WithEvents BarStaticItemVerziaCaption As BarStaticItem
+    ' (declared in another part of bMDIMain) Public WithEvents BarStaticItemVerziaCaption As BarStaticItem
 
     Public Overridable Sub SetVerziaCaption()
         BarStaticItemVerziaCaption.Caption = AplikaciaData.Verzia.Projekt
