@@ -38,6 +38,9 @@ Public Enum eAplikaciaTyp
     Sluzobne = 1009
     CommonDataBase = 1010
     Nezadané = 1011
+    ' Members used by part 036 (ObneDor.Fw.Win).
+    eApproky = 1101
+    eApUctovnictvo = 1102
     Main = 1012
     Ecosun_Fw = 1013
     Core = 1014

@@ -9,4 +9,7 @@ Public Enum eNaplnenieCiselnikov
     Opakovane = 1
     <System.ComponentModel.Description("Reverzná uzávierka - kopírovanie existujúcich číselníkov do starších rokov (vrátane vlastných úprav)")>
     ReverznaUzavierka = 2
+    ' Members part 036 (ObneDor.Fw.Win) passes: no filling at all, and filling everything on a first start.
+    Ziadne = -1
+    InicializujVsetko = 3
 End Enum

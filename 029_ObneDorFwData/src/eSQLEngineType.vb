@@ -13,4 +13,8 @@ Public Enum eSQLEngineType
     ''' Other is 0, so an unset field of this type reads as Other.
     ''' </summary>
     Other = 0
+
+    ' Names part 036 (ObneDor.Fw.Win) uses for an engine not yet given: the same value as Other.
+    Nezadany = 0
+    UNDEFINED = 0
 End Enum

@@ -21,4 +21,7 @@ Public Enum eTypVyberu
     <DescriptionEN("All records")>
     <System.ComponentModel.Description("Všetky záznamy")>
     Vsetky_zaznamy = 6
+
+    ' The name part 036 (ObneDor.Fw.Win) uses for the records marked with 'X'.
+    Oznacene = 1
 End Enum

@@ -50,6 +50,10 @@ Public Class bPanelData
     Public Overridable Sub ConnectPanelDataSource(ByVal PanelGrid As uPanelGrid)
     End Sub
 
+    ''' <summary>Parts the panel from the grid panel's data source again.</summary>
+    Public Overridable Sub DisconnectPanelDataSource(ByVal PanelGrid As uPanelGrid)
+    End Sub
+
     ''' <summary>Told when a sibling panel is shown or hidden.</summary>
     Public Overridable Sub OnPanelVisibleChanged(ByVal panel As bPanelData)
     End Sub

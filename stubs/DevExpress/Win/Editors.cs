@@ -231,6 +231,9 @@ namespace DevExpress.XtraEditors
         }
         public new RepositoryItemTextEdit Properties => (RepositoryItemTextEdit)((BaseEdit)this).Properties;
         public TextBoxMaskBox MaskBox => null;
+        protected virtual void UpdateMaskBoxProperties(bool always) { if (Box != null) { Box.AcceptsReturn = AcceptsReturn; Box.AcceptsTab = AcceptsTab; } }
+        protected virtual bool AcceptsReturn => false;
+        protected virtual bool AcceptsTab => false;
         bool boxUpdating;
         void OnBoxTextChanged()
         {
@@ -274,7 +277,7 @@ namespace DevExpress.XtraEditors
             if (p.MaxLength > 0) Box.MaxLength = p.MaxLength;
             Box.CharacterCasing = p.CharacterCasing;
         }
-        protected override void OnCreateControl() { base.OnCreateControl(); ApplyBox(); ApplyReadOnly(); SyncInner(); }
+        protected override void OnCreateControl() { base.OnCreateControl(); ApplyBox(); ApplyReadOnly(); UpdateMaskBoxProperties(true); SyncInner(); }
         public override void SelectAll() => Box?.SelectAll();
         public int SelectionStart { get => Box?.SelectionStart ?? 0; set { if (Box != null) Box.SelectionStart = value; } }
         public int SelectionLength { get => Box?.SelectionLength ?? 0; set { if (Box != null) Box.SelectionLength = value; } }
@@ -392,9 +395,6 @@ namespace DevExpress.XtraEditors
         protected virtual void OnPopupClosing(CloseUpEventArgs e) { }
         protected virtual PopupBaseForm CreatePopupForm() => new PopupBaseForm { OwnerEdit = this };
         protected virtual void FindClick(string text, bool isButtonClick) { }
-        protected virtual void UpdateMaskBoxProperties(bool always) { }
-        public virtual bool AcceptsReturn { get; set; }
-        public virtual bool AcceptsTab { get; set; }
         protected virtual void OnPopupClosed(PopupCloseMode closeMode) { }
         protected virtual void RaiseQueryCloseUp(CancelEventArgs e) => QueryCloseUp?.Invoke(this, e);
         protected override void OnClickButton(ButtonPressedEventArgs e)

@@ -91,7 +91,7 @@ namespace DevExpress.XtraEditors.Filtering
 }
 namespace DevExpress.XtraEditors.Popup
 {
-    public class PopupSearchLookUpEditForm : PopupBaseForm { public object Properties { get; set; } public TextEdit FindEdit2 { get; set; } public object ViewInfo { get; set; } }
+    public class PopupSearchLookUpEditForm : PopupBaseForm { public object Properties { get; set; } public TextEdit FindEdit2 { get; set; } public object ViewInfo { get; set; } protected virtual void FindClick(string text, bool isButtonClick) { } }
     public class PopupGridLookUpEditForm : PopupBaseForm { }
 }
 namespace DevExpress.XtraEditors.Registrator
@@ -199,11 +199,12 @@ namespace DevExpress.XtraEditors.DXErrorProvider
         public DXValidationProvider() { }
         public DXValidationProvider(IContainer c) : base(c) { }
         public ValidationMode ValidationMode { get; set; }
+        public bool ValidateHiddenControls { get; set; } = true;
         public event ValidationFailedEventHandler ValidationFailed;
         public event ValidationSucceededEventHandler ValidationSucceeded;
         public virtual void SetValidationRule(Control c, ValidationRuleBase rule) { if (c == null) return; if (rule == null) rules.Remove(c); else rules[c] = rule; }
         public ValidationRuleBase GetValidationRule(Control c) => c != null && rules.TryGetValue(c, out var r) ? r : null;
-        public bool Validate() { bool ok = true; foreach (var c in rules.Keys.ToList()) ok &= Validate(c); return ok; }
+        public bool Validate() { bool ok = true; foreach (var c in rules.Keys.ToList()) if (ValidateHiddenControls || c.Visible) ok &= Validate(c); return ok; }
         public bool Validate(Control c)
         {
             var r = GetValidationRule(c); if (r == null) return true;
@@ -435,7 +436,7 @@ namespace DevExpress.Utils.Layout
     public class StackPanel : FlowLayoutPanel { public StackPanelLayoutDirection LayoutDirection { get => ld; set { ld = value; FlowDirection = value == StackPanelLayoutDirection.TopDown ? FlowDirection.TopDown : value == StackPanelLayoutDirection.RightToLeft ? FlowDirection.RightToLeft : value == StackPanelLayoutDirection.BottomUp ? FlowDirection.BottomUp : FlowDirection.LeftToRight; } } StackPanelLayoutDirection ld; public bool UseSkinIndents { get; set; } }
     public class TablePanel : TableLayoutPanel { }
 }
-namespace DevExpress.Utils.Svg { public class SvgImage { public static SvgImage FromFile(string f) => new SvgImage(); public static SvgImage FromStream(System.IO.Stream s) => new SvgImage(); public double Width { get; set; } public double Height { get; set; } public Image Render(object palette, double scale = 1) => new Bitmap(Math.Max(1, (int)Width), Math.Max(1, (int)Height)); } public class SvgImageCollection : Dictionary<string, SvgImage> { } }
+namespace DevExpress.Utils.Svg { public class SvgPalette { public string Name { get; set; } public Dictionary<string, Color> Colors { get; } = new Dictionary<string, Color>(); public Color this[string name] { get => Colors.TryGetValue(name, out var c) ? c : Color.Empty; set => Colors[name] = value; } } public class SvgImage { public static SvgImage FromFile(string f) => new SvgImage(); public static SvgImage FromStream(System.IO.Stream s) => new SvgImage(); public double Width { get; set; } public double Height { get; set; } public Image Render(object palette, double scale = 1) => new Bitmap(Math.Max(1, (int)Width), Math.Max(1, (int)Height)); } public class SvgImageCollection : Dictionary<string, SvgImage> { } }
 namespace DevExpress.Utils.Svg.Extensions { public static class SvgSkinExtensions { public static bool IsSvgSkin(this LookAndFeel.UserLookAndFeel l) => false; } }
 namespace DevExpress.Utils.Filtering { public class FilteringUIContext : Component { public object Client { get; set; } public object ModelType { get; set; } public void RetrieveFields() { } } }
 namespace DevExpress.Utils.Filtering.Internal { }

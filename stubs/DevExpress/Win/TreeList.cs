@@ -122,6 +122,8 @@ namespace DevExpress.XtraTreeList
     public delegate void CustomRowFilterEventHandler(object sender, CustomRowFilterEventArgs e);
     public class FilterNodeEventArgs : NodeEventArgs { public FilterNodeEventArgs(TreeListNode node) : base(node) { } public bool Handled { get; set; } }
     public delegate void FilterNodeEventHandler(object sender, FilterNodeEventArgs e);
+    public class CalcNodeHeightEventArgs : NodeEventArgs { public CalcNodeHeightEventArgs(TreeListNode n, int h) : base(n) { NodeHeight = h; } public int NodeHeight { get; set; } }
+    public class CustomDrawNodeButtonEventArgs : EventArgs { public TreeListNode Node { get; set; } public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public bool Expanded { get; set; } public bool Handled { get; set; } public void DefaultDraw() { } }
     public class CustomDrawNodeCellEventArgs : EventArgs { public TreeListNode Node { get; set; } public TreeListColumn Column { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public string CellText { get; set; } public object CellValue { get; set; } public bool Handled { get; set; } public void DefaultDraw() { } }
     public delegate void CustomDrawNodeCellEventHandler(object sender, CustomDrawNodeCellEventArgs e);
     public class GetCustomNodeCellStyleEventArgs : EventArgs { public TreeListNode Node { get; set; } public TreeListColumn Column { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); }

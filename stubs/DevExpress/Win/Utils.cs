@@ -261,8 +261,7 @@ namespace DevExpress.Utils
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public AppearanceObject AppearanceTitle { get; } = new AppearanceObject();
         public bool AllowHtmlText { get; set; }
-        public bool AutoPopDelay { get; set; }
-        public int AutoPopDelayMs { get => tip.AutoPopDelay; set => tip.AutoPopDelay = value; }
+        public int AutoPopDelay { get => tip.AutoPopDelay; set => tip.AutoPopDelay = value; }
         public int InitialDelay { get => tip.InitialDelay; set => tip.InitialDelay = value; }
         public int ReshowDelay { get => tip.ReshowDelay; set => tip.ReshowDelay = value; }
         public bool KeepWhileHovered { get; set; }
@@ -285,7 +284,8 @@ namespace DevExpress.Utils
         public void ShowHint(string text, Point p) { }
         public void ShowHint(string text, string title) { }
         public void ShowHint(ToolTipControlInfo info) { }
-        public void ShowHint(ToolTipControllerShowEventArgs e) { }
+        public void ShowHint(ToolTipControllerShowEventArgs e) { BeforeShow?.Invoke(this, e); if (e.SelectedControl != null) tip.Show(e.ToolTip ?? "", e.SelectedControl); }
+        public void ShowHint(ToolTipControllerShowEventArgs e, Point screenPoint) { BeforeShow?.Invoke(this, e); if (e.SelectedControl != null) tip.Show(e.ToolTip ?? "", e.SelectedControl, e.SelectedControl.PointToClient(screenPoint)); }
         public void ShowHint(string text, Control c, ToolTipLocation loc) { if (c != null) tip.Show(text, c); }
         public void HideHint() { }
         public ToolTipControllerShowEventArgs CreateShowArgs() => new ToolTipControllerShowEventArgs();

@@ -83,7 +83,15 @@ namespace DevExpress.Skins
         public SvgPalettes CustomSvgPalettes { get; } = new SvgPalettes();
         public SvgPalettes SvgPalettes { get; } = new SvgPalettes();
     }
-    public class SvgPalettes : System.Collections.Generic.Dictionary<object, object> { }
+    public class SkinSvgPalette : Utils.Svg.SvgPalette { public Utils.Svg.SvgPalette CustomPalette { get; set; } }
+    /// <summary>A skin's palettes by name, made on first use.</summary>
+    public class SvgPalettes
+    {
+        readonly System.Collections.Generic.Dictionary<string, SkinSvgPalette> map = new System.Collections.Generic.Dictionary<string, SkinSvgPalette>();
+        public SkinSvgPalette this[string name] { get { name = name ?? ""; if (!map.TryGetValue(name, out var p)) map[name] = p = new SkinSvgPalette { Name = name }; return p; } }
+        public System.Collections.Generic.IEnumerable<string> Keys => map.Keys;
+        public int Count => map.Count;
+    }
     public class SkinProperties : System.Collections.Generic.Dictionary<string, object> { public object GetProperty(string n) => TryGetValue(n, out var v) ? v : null; public bool GetBoolean(string n) => GetProperty(n) is bool b && b; public int GetInteger(string n) => GetProperty(n) is int i ? i : 0; }
     public class SkinColors
     {
