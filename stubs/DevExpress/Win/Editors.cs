@@ -79,7 +79,7 @@ namespace DevExpress.XtraEditors
         object editValue;
         public BaseEdit()
         {
-            properties = CreateRepositoryItem();
+            properties = MakeRepositoryItem();
             properties.OwnerEdit = this;
             inner = CreateInnerControl();
             if (inner != null)
@@ -99,7 +99,15 @@ namespace DevExpress.XtraEditors
             Size = DefaultEditSize;
         }
         protected virtual Size DefaultEditSize => new Size(100, 20);
+        /// <summary>The settings object of this editor: the one registered under its type name, else its own kind.</summary>
         protected virtual RepositoryItem CreateRepositoryItem() => new RepositoryItem();
+        RepositoryItem MakeRepositoryItem()
+        {
+            var own = CreateRepositoryItem();
+            var reg = Registrator.EditorRegistrationInfo.Default.Editors.FirstOrDefault(e => e.Name == EditorTypeName && e.RepositoryType != null);
+            if (reg != null && own.GetType().IsAssignableFrom(reg.RepositoryType)) return (RepositoryItem)Activator.CreateInstance(reg.RepositoryType);
+            return own;
+        }
         protected virtual Control CreateInnerControl() => null;
         public Control InnerControl => inner;
         public RepositoryItem Properties => properties;
