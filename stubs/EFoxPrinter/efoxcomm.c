@@ -9,6 +9,7 @@
 #define _GNU_SOURCE
 #include <dlfcn.h>
 #include <netdb.h>
+#include <pthread.h>
 #include <stdarg.h>
 #include <stdio.h>
 #include <stdlib.h>
@@ -19,6 +20,7 @@
 #define MAXH 32
 static int sock[MAXH];
 static char *resp[MAXH];
+static pthread_mutex_t lock = PTHREAD_MUTEX_INITIALIZER; /* one call at a time on a link */
 static int lastErr[MAXH];
 
 static const char *I(int v)
@@ -41,6 +43,7 @@ static int sendAll(int fd, const char *p, size_t n)
 }
 
 /* Sends name and n string fields; returns the printer's code (-625: link error, -202: bad handle). */
+static int exchange(int h, const char *msg, size_t len);
 static int call(int h, const char *name, int n, ...)
 {
     if (h <= 0 || h >= MAXH || sock[h] <= 0) return -202;
@@ -58,9 +61,16 @@ static int call(int h, const char *name, int n, ...)
     }
     va_end(ap);
     msg[len++] = 0;
-    int rc = sendAll(sock[h], msg, len);
+    pthread_mutex_lock(&lock);
+    int code = exchange(h, msg, len);
+    pthread_mutex_unlock(&lock);
     free(msg);
-    if (rc < 0) return lastErr[h] = -625;
+    return code;
+}
+
+static int exchange(int h, const char *msg, size_t len)
+{
+    if (sendAll(sock[h], msg, len) < 0) return lastErr[h] = -625;
 
     size_t rcap = 1024, rl = 0;
     char *r = malloc(rcap);

@@ -30,7 +30,7 @@ Public Class ElcomCommTests
     <Fact>
     Public Sub Inicializacia_TestAStav()
         Assert.True(Fm.Inicializacia())
-        Assert.True(Fm.TestKomunikacie())
+        Assert.True(ObneDor.FiscalModul.Tests.Okna.BezKontextuTestu(Function() Fm.TestKomunikacie()))
         Assert.Equal("FP_PS_MONITOR", Fm.Stav())
         Assert.Equal("0.45", Fm.Protokol)
         Assert.Equal("88812345678901234", Fm.DKP)

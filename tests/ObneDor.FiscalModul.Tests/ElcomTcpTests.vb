@@ -28,11 +28,19 @@ Public Class ElcomTcpTests
         Return p
     End Function
 
+    Private Shared Function FiServBezi() As Boolean
+        Try
+            Return Process.GetProcessesByName("FiServ").Length > 0
+        Catch ex As InvalidOperationException
+            Return True ' a process ended while the list was read
+        End Try
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Fm.Destroy()
         ' The stand-in ends on EXIT; the next test's driver must not find it still running.
         Dim Koniec = Now.AddSeconds(10)
-        While Process.GetProcessesByName("FiServ").Length > 0 AndAlso Now < Koniec
+        While FiServBezi() AndAlso Now < Koniec
             Threading.Thread.Sleep(50)
         End While
         Okna.Dispose()

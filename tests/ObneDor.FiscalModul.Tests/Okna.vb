@@ -27,6 +27,20 @@ Public NotInheritable Class Okna
         Next
     End Sub
 
+    ''' <summary>
+    ''' TestKomunikacie runs a BackgroundWorker, which reports its end to the caller's
+    ''' synchronization context; xunit's test context would wait for that report forever.
+    ''' </summary>
+    Public Shared Function BezKontextuTestu(Of T)(Volanie As Func(Of T)) As T
+        Dim Povodny = Threading.SynchronizationContext.Current
+        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
+        Try
+            Return Volanie()
+        Finally
+            Threading.SynchronizationContext.SetSynchronizationContext(Povodny)
+        End Try
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Casovac.Stop()
         Casovac.Dispose()
