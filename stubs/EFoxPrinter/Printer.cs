@@ -70,6 +70,8 @@ namespace EFoxPrinterStandIn
             vatRates = ekasa ? new decimal[] { 0, 23, 5, 0, 0, 0, 19, 20, 10 } : new decimal[] { 0, 20, 10, 5, 0, 0, 0, 0, 0 };
             vatFlags = ekasa ? new[] { 0, 1, 1, 1, 4, 2, 1, 1, 1 } : new[] { 0, 1, 1, 1, 1, 3, 5, 4, 4 };
             for (int i = 1; i <= 5; i++) payments[i] = new[] { "Platba " + i, "3" };
+            // the eKasa printer plans its own inspection (request 2) a year after fiscalization
+            if (ekasa) inspectionLimit[2] = Stamp(fiscalization.AddDays(366));
         }
 
         DateTime Now { get { return DateTime.Now + clockOffset; } }
