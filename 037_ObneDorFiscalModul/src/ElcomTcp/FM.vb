@@ -641,11 +641,15 @@ Partial Public Class FM
 
         For Each Proc As Process In Process.GetProcesses()
             ' The name match ignores case and is limited to the caller's Windows session, so
-            ' server processes in other terminal sessions are neither counted nor killed.
-            If Proc.ProcessName.ToLower = NazovServerProces.ToLower And Proc.SessionId = SessionCurrent Then
-                Sem = True
-                Exit For
-            End If
+            ' server processes in other terminal sessions are neither counted nor killed. Under
+            ' Mono a process that ends while the list is read throws on ProcessName; it is skipped.
+            Try
+                If Proc.ProcessName.ToLower = NazovServerProces.ToLower And Proc.SessionId = SessionCurrent Then
+                    Sem = True
+                    Exit For
+                End If
+            Catch ex As InvalidOperationException
+            End Try
         Next
 
         Return Sem
@@ -682,12 +686,16 @@ Partial Public Class FM
         Dim SessionCurrent As Integer = Process.GetCurrentProcess().SessionId
 
         For Each Proc As Process In Process.GetProcesses()
-            If Proc.ProcessName.ToLower = NazovServerProces.ToLower And Proc.SessionId = SessionCurrent Then
-                ' Only the first matching process in this session is killed.
-                Proc.Kill()
-                Sem = True
-                Exit For
-            End If
+            Try
+                If Proc.ProcessName.ToLower = NazovServerProces.ToLower And Proc.SessionId = SessionCurrent Then
+                    ' Only the first matching process in this session is killed.
+                    Proc.Kill()
+                    Sem = True
+                    Exit For
+                End If
+            Catch ex As InvalidOperationException
+                ' ended while the list was read (Mono)
+            End Try
         Next
 
         Return Sem
