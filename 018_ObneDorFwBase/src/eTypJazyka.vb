@@ -11,4 +11,9 @@ Public Enum eTypJazyka
     CZ
     RU
     DE
+    ' Names part 029 (ObneDor.Fw.Data) uses.
+    Slovensky = SK
+    Anglicky = EN
+    Nedefinované = XX
+    Ostatny = 6
 End Enum

@@ -9,7 +9,7 @@ namespace Talterix
     using System.Diagnostics;
 
     [System.Runtime.InteropServices.ComVisible(false)]
-    public class BosConnector
+    public partial class BosConnector
     {
         public enum BosAuthMethod
         {
@@ -57,7 +57,7 @@ namespace Talterix
 
         }
 
-        public class BosDataRequest
+        public partial class BosDataRequest
         {
             private string _type;
             private string _query;
@@ -287,13 +287,13 @@ namespace Talterix
         public BosConnector(string url)
             : this()
         {
-            this.Url = url;
+            this.Url = ToServer(url);
         }
 
         public BosConnector(string url, int timeout)
             : this()
         {
-            this.Url = url;
+            this.Url = ToServer(url);
             // A zero or negative timeout is ignored, and the 60000 ms default set by this() is
             // kept.
             if (timeout > 0)
@@ -408,7 +408,7 @@ namespace Talterix
             request = (HttpWebRequest)WebRequest.Create(uri);
             request.Timeout = this.Timeout;
             // Hlavicky
-            request.Headers.Add("Accept", "utf-8");
+            request.Accept = "utf-8";
             request.Headers.Add("Api-RequestType", i);
             request.Headers.Add("Authentication", this.AuthMethod.ToString());
             // ASCII encoding turns any non-ASCII character in the credentials into '?'. A null
@@ -605,7 +605,7 @@ namespace Talterix
             Stopwatch sw = new Stopwatch();
             HttpWebResponse response = null;
 
-            request.Headers.Add("Accept", "utf-8");
+            request.Accept = "utf-8";
             request.Headers.Add("Api-RequestType", req.HelperRequestType);
             request.Headers.Add("Authentication", this.AuthMethod.ToString());
             request.Headers.Add(
