@@ -54,6 +54,7 @@ Namespace ElcomComm
             Me.prp_PrinterTyp = PrinterType
 
             SplashOkno = New frmSplash
+            Uspora = New UspornyRezim
         End Sub
 
         ''' <summary>
