@@ -23,8 +23,16 @@ namespace DevExpress.Xpo
     public delegate void XPCollectionChangedEventHandler(object sender, XPCollectionChangedEventArgs e);
     [Flags] public enum CollectionBindingBehavior { AllowNone = 0, AllowNew = 1, AllowRemove = 2, AllowNewAndRemove = 3 }
 
-    public abstract class XPBaseCollection : Component, IList, IBindingList, ITypedList, ISessionProvider
+    public abstract class XPBaseCollection : Component, IList, IBindingList, ITypedList, ISessionProvider, IXPClassInfoAndSessionProvider
     {
+        XPClassInfo IXPClassInfoProvider.ClassInfo => ObjectClassInfo;
+        /// <summary>The members a grid shows by default for a class: its public persistent members and keys (no service fields).</summary>
+        public static System.Collections.Specialized.StringCollection GetDefaultDisplayableProperties(XPClassInfo info)
+        {
+            var res = new System.Collections.Specialized.StringCollection();
+            foreach (var m in info.Members.Where(m => m.IsPublic && !m.IsService && !m.IsCollection && (m.IsPersistent || m.IsAliased || m.IsKey))) res.Add(m.Name);
+            return res;
+        }
         protected readonly List<object> items = new List<object>();
         bool loaded;
         CriteriaOperator criteria, filter;

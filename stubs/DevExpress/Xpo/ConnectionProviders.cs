@@ -316,7 +316,7 @@ namespace DevExpress.Xpo.DB
         {
             var cols = string.Join(",", table.Columns.Select(c => FormatColumnSafe(c.Name) + " " + GetSqlCreateColumnFullAttributes(table, c)));
             var keys = table.PrimaryKey != null && !table.Columns.Any(c => c.IsKey && c.IsIdentity) && table.PrimaryKey.Columns.Count > 0
-                ? ", constraint " + FormatConstraint("PK_" + table.Name) + " primary key (" + string.Join(",", table.PrimaryKey.Columns.Select(FormatColumnSafe)) + ")" : "";
+                ? ", constraint " + FormatConstraint("PK_" + table.Name) + " primary key (" + string.Join(",", table.PrimaryKey.Columns.Cast<string>().Select(FormatColumnSafe)) + ")" : "";
             ExecuteSqlSchemaUpdate("Table", table.Name, "", "create table " + FormatTableSafe(table) + " (" + cols + keys + ")");
         }
         public virtual void CreateColumn(DBTable table, DBColumn column)
@@ -328,7 +328,7 @@ namespace DevExpress.Xpo.DB
         {
             var name = index.Name ?? ("i" + string.Join("", index.Columns) + "_" + table.Name);
             if (name.Length > 60) name = name.Substring(0, 52) + ((uint)name.GetHashCode()).ToString("x8");
-            ExecuteSqlSchemaUpdate("Index", name, table.Name, "create " + (index.IsUnique ? "unique " : "") + "index " + FormatConstraint(name) + " on " + FormatTableSafe(table) + " (" + string.Join(",", index.Columns.Select(FormatColumnSafe)) + ")");
+            ExecuteSqlSchemaUpdate("Index", name, table.Name, "create " + (index.IsUnique ? "unique " : "") + "index " + FormatConstraint(name) + " on " + FormatTableSafe(table) + " (" + string.Join(",", index.Columns.Cast<string>().Select(FormatColumnSafe)) + ")");
         }
         public virtual void CreateForeignKey(DBTable table, DBForeignKey fk) { }
         protected string FormatTableSafe(DBTable table) => FormatTable(ComposeSafeSchemaName(table.Name), ComposeSafeTableName(table.Name));

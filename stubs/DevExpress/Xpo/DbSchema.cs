@@ -81,7 +81,7 @@ namespace DevExpress.Xpo.DB
     [Serializable]
     public class DBIndex
     {
-        public string Name; public StringCollection Columns = new StringCollection(); public bool IsUnique;
+        public string Name; public System.Collections.Specialized.StringCollection Columns = new System.Collections.Specialized.StringCollection(); public bool IsUnique;
         public DBIndex() { }
         public DBIndex(ICollection columns, bool isUnique) { foreach (string c in columns) Columns.Add(c); IsUnique = isUnique; }
         public DBIndex(string name, ICollection columns, bool isUnique) : this(columns, isUnique) { Name = name; }
@@ -90,11 +90,10 @@ namespace DevExpress.Xpo.DB
     [Serializable]
     public class DBForeignKey : DBIndex
     {
-        public string PrimaryKeyTable; public StringCollection PrimaryKeyTableKeyColumns = new StringCollection();
+        public string PrimaryKeyTable; public System.Collections.Specialized.StringCollection PrimaryKeyTableKeyColumns = new System.Collections.Specialized.StringCollection();
         public DBForeignKey() { }
-        public DBForeignKey(ICollection columns, string primaryKeyTable, StringCollection primaryKeyTableKeyColumns) : base(columns, false) { PrimaryKeyTable = primaryKeyTable; PrimaryKeyTableKeyColumns = primaryKeyTableKeyColumns; }
+        public DBForeignKey(ICollection columns, string primaryKeyTable, System.Collections.Specialized.StringCollection primaryKeyTableKeyColumns) : base(columns, false) { PrimaryKeyTable = primaryKeyTable; PrimaryKeyTableKeyColumns = primaryKeyTableKeyColumns; }
     }
-    public class StringCollection : List<string> { public StringCollection() { } public StringCollection(IEnumerable<string> items) : base(items) { } }
 
     [Serializable]
     public class DBTable
@@ -108,7 +107,7 @@ namespace DevExpress.Xpo.DB
         public void AddIndex(DBIndex index) { Indexes.Add(index); }
         public void AddForeignKey(DBForeignKey fk) { ForeignKeys.Add(fk); }
         public bool IsForeignKeyIncluded(DBForeignKey fk) => ForeignKeys.Contains(fk);
-        public bool IsIndexIncluded(DBIndex index) => Indexes.Any(i => i.Columns.SequenceEqual(index.Columns, StringComparer.OrdinalIgnoreCase));
+        public bool IsIndexIncluded(DBIndex index) => Indexes.Any(i => i.Columns.Cast<string>().SequenceEqual(index.Columns.Cast<string>(), StringComparer.OrdinalIgnoreCase));
         public override string ToString() => Name;
     }
 

@@ -184,9 +184,12 @@ namespace DevExpress.Xpo.Helpers
             return vals.FirstOrDefault();
         }
         static bool ToBool(object v) => v is bool b ? b : v != null && !(v is DBNull) && System.Convert.ToBoolean(v, CultureInfo.InvariantCulture);
+        /// <summary>When set, reads a property path of an object (an evaluator context's descriptor does this).</summary>
+        public Func<object, string, object> PropertyResolver { get; set; }
         object Prop(object obj, string path, object parentObj)
         {
             if (path.StartsWith("^.")) return Prop(parentObj, path.Substring(2), null);
+            if (PropertyResolver != null && obj != null) return PropertyResolver(obj, path);
             foreach (var part in path.Split('.'))
             {
                 if (obj == null) return null;
@@ -369,6 +372,66 @@ namespace DevExpress.Xpo.Helpers
                     return new BinaryOperator(Convert(mc.Arguments[0]), Convert(mc.Arguments[1]), BinaryOperatorType.Equal);
             }
             return new OperandValue(Expression.Lambda(e).Compile().DynamicInvoke());
+        }
+    }
+}
+
+namespace DevExpress.Xpo.Helpers
+{
+    using System.ComponentModel;
+    using DevExpress.Xpo.Metadata;
+
+    public interface IXPDictionaryProvider { XPDictionary Dictionary { get; } }
+    public interface IXPClassInfoProvider : IXPDictionaryProvider { XPClassInfo ClassInfo { get; } }
+    public interface IXPClassInfoAndSessionProvider : IXPClassInfoProvider, ISessionProvider { }
+
+    public static class StringListHelper
+    {
+        public static string DelimitedText(System.Collections.IEnumerable list, string delimiter) => string.Join(delimiter, list.Cast<object>());
+    }
+
+    /// <summary>Reads one member path (e.g. "Skupina.Nazov") of a persistent class as a grid column.</summary>
+    public class XPPropertyDescriptorBase : PropertyDescriptor
+    {
+        readonly XPClassInfo classInfo; readonly MemberInfoCollection path;
+        public XPPropertyDescriptorBase(XPClassInfo classInfo, string name) : base(name, null)
+        {
+            this.classInfo = classInfo;
+            path = MemberInfoCollection.ParsePath(classInfo, GetMemberName(name));
+        }
+        /// <summary>The member path of a column name ("Skupina!" names the reference itself).</summary>
+        public static string GetMemberName(string name) => name?.TrimEnd('!');
+        public override Type ComponentType => classInfo.ClassType;
+        public override bool IsReadOnly => path.Count != 1 || path[0].IsReadOnly;
+        public override Type PropertyType => path.Count == 0 ? typeof(object) : path[path.Count - 1].MemberType;
+        public override bool CanResetValue(object component) => false;
+        public override object GetValue(object component)
+        {
+            object o = component;
+            foreach (var m in path) { if (o == null) return null; o = m.GetValue(o); }
+            return o;
+        }
+        public override void ResetValue(object component) { }
+        public override void SetValue(object component, object value) { if (path.Count == 1) path[0].SetValue(component, value); }
+        public override bool ShouldSerializeValue(object component) => false;
+    }
+
+    /// <summary>The columns of a persistent class; Find with create adds a column for a member path.</summary>
+    public class XPPropertyDescriptorCollection : PropertyDescriptorCollection
+    {
+        readonly XPClassInfo classInfo;
+        public XPPropertyDescriptorCollection(Session session, XPClassInfo classInfo) : this(session, classInfo, new PropertyDescriptor[0]) { }
+        public XPPropertyDescriptorCollection(Session session, XPClassInfo classInfo, PropertyDescriptor[] descriptors) : base(descriptors, false)
+        {
+            Session = session; this.classInfo = classInfo;
+        }
+        public Session Session { get; }
+        public PropertyDescriptor Find(string name, bool ignoreCase, bool create) => base.Find(name, ignoreCase) ?? (create ? CreateAndAdd(name) : null);
+        public new PropertyDescriptor Find(string name, bool ignoreCase) => Find(name, ignoreCase, true);
+        PropertyDescriptor CreateAndAdd(string name)
+        {
+            try { var pd = new XPPropertyDescriptorBase(classInfo, name); Add(pd); return pd; }
+            catch (ArgumentException) { return null; }
         }
     }
 }

@@ -12,6 +12,8 @@ namespace DevExpress.Xpo.Metadata
 {
     public abstract class XPDictionary
     {
+        /// <summary>Custom criteria functions registered for this dictionary (none are registered here).</summary>
+        public System.Collections.ICollection CustomFunctionOperators { get; } = new List<object>();
         readonly ConcurrentDictionary<Type, XPClassInfo> classes = new ConcurrentDictionary<Type, XPClassInfo>();
         public XPClassInfo GetClassInfo(Type classType)
         {
@@ -81,6 +83,18 @@ namespace DevExpress.Xpo.Metadata
         public MemberInfoCollection(XPClassInfo owner, params XPMemberInfo[] members) { AddRange(members); }
         public MemberInfoCollection(XPClassInfo owner, string[] names) { foreach (var n in names) Add(owner.GetMember(n)); }
         public static MemberInfoCollection ParsePath(XPClassInfo ci, string path) => ParsePersistentPath(ci, path);
+        /// <summary>The last member of a member path, Nothing when a part is not found.</summary>
+        public static XPMemberInfo FindMember(XPClassInfo ci, string path)
+        {
+            XPMemberInfo m = null;
+            foreach (var part in path.Split('.'))
+            {
+                if (ci == null) return null;
+                m = ci.FindMember(part); if (m == null) return null;
+                ci = m.IsCollection ? m.CollectionElementType : m.ReferenceType;
+            }
+            return m;
+        }
         public static MemberInfoCollection ParsePersistentPath(XPClassInfo ci, string path)
         {
             var res = new MemberInfoCollection(ci);
@@ -134,6 +148,8 @@ namespace DevExpress.Xpo.Metadata
         public ICollection<XPMemberInfo> CollectionProperties => OwnMembers.Where(m => m.IsAssociationList).ToList();
         public ICollection<XPMemberInfo> AssociationListProperties => CollectionProperties;
         public XPMemberInfo FindMember(string name) => OwnMembers.FirstOrDefault(m => m.Name == name) ?? OwnMembers.FirstOrDefault(m => string.Equals(m.Name, name, StringComparison.OrdinalIgnoreCase));
+        /// <summary>Reads the class's members (and other public properties) of an object when a criteria expression is evaluated on it.</summary>
+        public DevExpress.Data.Filtering.Helpers.EvaluatorContextDescriptor GetEvaluatorContextDescriptor() => new DevExpress.Data.Filtering.Helpers.EvaluatorContextDescriptorDefault(ClassType);
         public XPMemberInfo GetMember(string name) => FindMember(name) ?? throw new ArgumentException("Member '" + name + "' not found in " + FullName);
         public XPMemberInfo GetPersistentMember(string name) { var m = FindMember(name); return m != null && m.IsPersistent ? m : null; }
         public bool IsAssignableTo(XPClassInfo other) => other != null && other.ClassType.IsAssignableFrom(ClassType);
