@@ -69,4 +69,22 @@ Public Class FwDataTesty
         End Using
     End Sub
 
+    <Theory>
+    <InlineData(eXPOProviders.MySQL)>
+    <InlineData(eXPOProviders.PostgreSQL)>
+    Public Sub DatoveProstredieNaServeri(provider As eXPOProviders)
+        Using server = If(provider = eXPOProviders.MySQL, ServerDatabazy.MariaDb(), ServerDatabazy.PostgreSql())
+            Using p As New Prostredie(provider, server)
+                Using uow As New UnitOfWorkSun(p.App)
+                    Dim u As New tUzivatel(uow) With {.LoginMeno = "jano", .Heslo = "tajne"}
+                    uow.CommitChanges()
+                End Using
+                Using uow As New UnitOfWorkSun(p.App)
+                    Dim u = uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", "jano"))
+                    Assert.Equal("tajne", u.Heslo)
+                End Using
+            End Using
+        End Using
+    End Sub
+
 End Class

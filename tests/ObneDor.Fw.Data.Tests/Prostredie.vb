@@ -13,6 +13,11 @@ Public Class Prostredie
     Public ReadOnly UowDP As UnitOfWorkSun
 
     Public Sub New()
+        Me.New(eXPOProviders.SQLite, Nothing)
+    End Sub
+
+    ' An environment on a database server: its address, login and port go into the record as the user enters them.
+    Public Sub New(provider As eXPOProviders, server As ServerDatabazy)
         Directory.CreateDirectory(Adresar)
         App = New AplikaciaData(eAplikaciaTyp.Data, New SpolocneAppData())
         ' The year and period the user works in (chosen after login).
@@ -21,7 +26,12 @@ Public Class Prostredie
         AppDP = New AplikaciaData(eAplikaciaTyp.Data, New SpolocneAppData())
         AppDP.NastavDefaultDataLayerSun(SQLiteConnectionProvider.GetConnectionString(Path.Combine(Adresar, "DatoveProstredia.db")), AutoCreateOption.DatabaseAndSchema)
         UowDP = New UnitOfWorkSun(AppDP)
-        Zaznam = New tDatoveProstredie(UowDP) With {.Nazov = "Test", .XpoProvider = eXPOProviders.SQLite, .Databaza = Path.Combine(Adresar, "firma")}
+        If server Is Nothing Then
+            Zaznam = New tDatoveProstredie(UowDP) With {.Nazov = "Test", .XpoProvider = provider, .Databaza = Path.Combine(Adresar, "firma")}
+        Else
+            Zaznam = New tDatoveProstredie(UowDP) With {.Nazov = "Test", .XpoProvider = provider, .Server = "127.0.0.1", .Databaza = "firma",
+                .DbUzivatel = If(provider = eXPOProviders.PostgreSQL, "postgres", "root"), .DbHeslo = "", .DalsieNastavenie = $"port={server.Port}"}
+        End If
         App.NastavDefaultDataLayerSun(ConnectionSun.DajConnectionString(Zaznam), AutoCreateOption.DatabaseAndSchema)
     End Sub
 

@@ -399,7 +399,8 @@ namespace DevExpress.Xpo
         public static IDataStore GetConnectionProvider(string connectionString, AutoCreateOption defaultAutoCreateOption, out IDisposable[] objectsToDisposeOnDisconnect)
         {
             var provider = ConnectionStringParser.Get(connectionString, DataStoreBase.XpoProviderTypeParameterName) ?? throw new ArgumentException("The connection string names no XpoProvider: " + connectionString);
-            return DataStoreBase.QueryDataStore(provider, connectionString, defaultAutoCreateOption, out objectsToDisposeOnDisconnect);
+            // As XPO does, the provider gets the connection string without its XpoProvider part.
+            return DataStoreBase.QueryDataStore(provider, ConnectionStringParser.Remove(connectionString, DataStoreBase.XpoProviderTypeParameterName), defaultAutoCreateOption, out objectsToDisposeOnDisconnect);
         }
         public static IDataStore GetConnectionProvider(System.Data.IDbConnection connection, AutoCreateOption autoCreateOption) => DataStoreBase.QueryDataStore(connection, autoCreateOption);
         public static IDataLayer GetDataLayer(string connectionString, AutoCreateOption defaultAutoCreateOption) => GetDataLayer(connectionString, Dictionary, defaultAutoCreateOption);

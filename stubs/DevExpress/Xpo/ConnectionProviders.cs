@@ -638,6 +638,18 @@ namespace DevExpress.Xpo.DB
             return new MySqlConnectionProvider(c, autoCreateOption);
         }
         public static void Register() { RegisterDataStoreProvider(XpoProviderTypeString, CreateProviderFromString); }
+        /// <summary>Creates the database on the server (connected without one), then opens it.</summary>
+        protected override void CreateDataBase()
+        {
+            var db = Connection.Database;
+            var cs = ConnectionStringParser.Remove(Connection.ConnectionString, "database", "initial catalog");
+            using (var c = (IDbConnection)Activator.CreateInstance(Connection.GetType(), cs))
+            {
+                c.Open();
+                using (var cmd = c.CreateCommand()) { cmd.CommandText = "CREATE DATABASE IF NOT EXISTS `" + db.Replace("`", "``") + "` CHARACTER SET utf8mb4"; cmd.ExecuteNonQuery(); }
+            }
+            base.CreateDataBase();
+        }
         protected override string IdentitySql => "select LAST_INSERT_ID()";
         protected override string IdentityColumnDefinition => "auto_increment primary key";
         protected override string GetSqlCreateColumnFullAttributes(DBTable table, DBColumn column, bool forTableCreate)
