@@ -87,4 +87,75 @@ Public Class FwDataTesty
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ValidaciaOdmietneDuplicitnyLogin()
+        Using p As New Prostredie()
+            p.Prihlas("jozo")
+            Using uow As New UnitOfWorkSun(p.App)
+                Dim iny As New tUzivatel(uow) With {.LoginMeno = "fero"}
+                Assert.True(uow.Validacia(eUowValidacia.Všetko))
+                Dim duplicitny As New tUzivatel(uow) With {.LoginMeno = "jozo"}
+                Assert.False(uow.Validacia(eUowValidacia.Všetko))
+                Assert.Contains(uow.ZoznamValidacnychSprav, Function(s) s.Contains("prihlasovacím menom už existuje"))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ZmenaZaznamuIdeDoAuditLogu()
+        Using p As New Prostredie()
+            Dim ja = p.Prihlas("admin")
+            Dim oid As Guid
+            Using uow As New UnitOfWorkSun(p.App)
+                Dim k As New tKategoriaPrilohy(uow) With {.Nazov = "Zmluvy"}
+                uow.CommitChanges()
+                oid = k.Oid
+                k.Nazov = "Faktúry"
+                uow.CommitChanges()
+            End Using
+            Using uow As New UnitOfWorkSun(p.App)
+                Dim zaznamy = New XPCollection(Of tAuditLog)(uow, CriteriaOperator.Parse("ObjektOid = ?", oid)).ToList()
+                Assert.NotEmpty(zaznamy)
+                Assert.All(zaznamy, Sub(z) Assert.Equal("admin", z.Uzivatel))
+                Assert.Contains(zaznamy, Function(z) z.ZmenenePolia IsNot Nothing AndAlso z.ZmenenePolia.Contains("Faktúry"))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KopiaZaznamuSAgregovanymiPolozkami()
+        Using p As New Prostredie()
+            p.Prihlas("admin")
+            Using uow As New UnitOfWorkSun(p.App)
+                Dim k As New tKategoriaPrilohy(uow) With {.Nazov = "Zmluvy"}
+                k.PodKategoria.Add(New tpodKategoriaPrilohy(uow) With {.Nazov = "Nájomné"})
+                k.PodKategoria.Add(New tpodKategoriaPrilohy(uow) With {.Nazov = "Dodávateľské"})
+                uow.CommitChanges()
+                Dim kopia = DirectCast(k.Kopia(), tKategoriaPrilohy)
+                Assert.True(kopia.JeKopia)
+                Assert.NotEqual(k.Oid, kopia.Oid)
+                uow.CommitChanges()
+            End Using
+            Using uow As New UnitOfWorkSun(p.App)
+                Dim kategorie = New XPCollection(Of tKategoriaPrilohy)(uow).ToList()
+                Assert.Equal(2, kategorie.Count)
+                Assert.All(kategorie, Sub(k) Assert.Equal({"Dodávateľské", "Nájomné"}, k.PodKategoria.Cast(Of tpodKategoriaPrilohy).Select(Function(x) x.Nazov).OrderBy(Function(x) x).ToArray()))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ZamokZaznamuBezZivehoVlastnikaSaUvolni()
+        Using p As New Prostredie()
+            Dim ja = p.Prihlas("admin")
+            ZamokData.Zamkni(GetType(tUzivatel), ja.Oid, p.App)
+            Assert.True(ZamokData.JeZamknutyMnou(ja, p.App))
+            ' No heartbeat of the owner (the program was not started): the lock counts as stale and is removed.
+            Assert.False(ZamokData.JeZamknuty(ja, p.App))
+            Using uow As New UnitOfWorkSun(p.App)
+                Assert.Empty(New XPCollection(Of tZamok)(uow))
+            End Using
+        End Using
+    End Sub
+
 End Class

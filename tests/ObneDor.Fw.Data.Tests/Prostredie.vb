@@ -35,6 +35,17 @@ Public Class Prostredie
         App.NastavDefaultDataLayerSun(ConnectionSun.DajConnectionString(Zaznam), AutoCreateOption.DatabaseAndSchema)
     End Sub
 
+    ' The login: the user's record (created here) becomes the application's current user.
+    Public Function Prihlas(login As String) As tUzivatel
+        Using uow As New UnitOfWorkSun(App)
+            Dim u As New tUzivatel(uow) With {.LoginMeno = login}
+            uow.CommitChanges()
+        End Using
+        Dim uowPrihlasenia As New UnitOfWorkSun(App)
+        App.AktualnyUzivatel = uowPrihlasenia.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", login))
+        Return App.AktualnyUzivatel
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
             App.Dispose()

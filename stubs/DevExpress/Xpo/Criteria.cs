@@ -27,7 +27,9 @@ namespace DevExpress.Data.Filtering
         IsOutlookIntervalEarlierThisMonth, IsOutlookIntervalEarlierThisYear, IsOutlookIntervalPriorThisYear, IsThisWeek, IsThisMonth,
         IsThisYear, IsNextMonth, IsNextYear, IsLastMonth, IsLastYear, IsYearToDate, IsSameDay, InRange, InDateRange, DateDiffTick, DateDiffSecond,
         DateDiffMilliSecond, DateDiffMinute, DateDiffHour, DateDiffDay, DateDiffMonth, DateDiffYear, GetDate, GetMilliSecond, GetSecond, GetMinute,
-        GetHour, GetDay, GetMonth, GetYear, GetDayOfWeek, GetDayOfYear, GetTimeOfDay, Now, UtcNow, Today, AddTimeSpan, AddTicks, AddMilliSeconds,
+        GetHour, GetDay, GetMonth, GetYear, GetDayOfWeek, GetDayOfYear, GetTimeOfDay,
+        // The program asks for the server's current date and time by the code 127 (DataSpolFun.VratServerDatumCas).
+        Now = 127, UtcNow, Today, AddTimeSpan, AddTicks, AddMilliSeconds,
         AddSeconds, AddMinutes, AddHours, AddDays, AddMonths, AddYears, IsJanuary, IsFebruary, IsMarch, IsApril, IsMay, IsJune, IsJuly, IsAugust,
         IsSeptember, IsOctober, IsNovember, IsDecember
     }
