@@ -158,4 +158,48 @@ Public Class FwDataTesty
         End Using
     End Sub
 
+    <Fact>
+    Public Sub GlobalneNastaveniaSaUloziaAInyPocitacIchNacita()
+        Using p As New Prostredie()
+            p.Prihlas("admin")
+            p.App.NastaveniaFw.Global.ZamykanieZaznamov = True
+            p.App.NastaveniaFw.Ulozit()
+            ' Another workstation opens the same data environment.
+            Dim ina As New AplikaciaData(eAplikaciaTyp.Data, New SpolocneAppData())
+            ina.ROT = p.App.ROT
+            ina.NastavDefaultDataLayerSun(ConnectionSun.DajConnectionString(p.Zaznam), AutoCreateOption.SchemaAlreadyExists)
+            ina.NastaveniaFw.ResetNastaveni()
+            Assert.True(ina.NastaveniaFw.Global.ZamykanieZaznamov)
+            Assert.True(ina.SpolocneAppData.ZamykanieZaznamov)
+        End Using
+    End Sub
+
+    <Theory>
+    <InlineData(PrenosFTP.eTypPripojenia.NET)>
+    <InlineData(PrenosFTP.eTypPripojenia.WinSCP)>
+    Public Sub PrenosSuborovNaFtpServer(typ As PrenosFTP.eTypPripojenia)
+        Using p As New Prostredie(), server As New FtpServerStandIn.FtpServer(Path.Combine(p.Adresar, "ftp"), "partner", "heslo")
+            Dim subor = Path.Combine(p.Adresar, "faktura.xml")
+            File.WriteAllText(subor, "<faktura cislo=""1""/>")
+            ' The connection as it is kept in the data environment.
+            Dim pripojenie As tPripojenieFTP
+            Using uow As New UnitOfWorkSun(p.App)
+                pripojenie = New tPripojenieFTP(uow) With {.Nazov = "Partner", .Typ = typ, .Server = "127.0.0.1", .Port = server.Port, .Uzivatel = "partner", .Heslo = "heslo", .Pasivne = True, .Adresar = ""}
+                uow.CommitChanges()
+            End Using
+            Dim prenos As New PrenosFTP(pripojenie)
+            Dim chyba As String = String.Empty
+            Assert.True(prenos.UploadFile(chyba, subor), chyba)
+            Assert.Equal("<faktura cislo=""1""/>", File.ReadAllText(Path.Combine(server.Root, "faktura.xml")))
+            Assert.Contains(prenos.GetListOfFiles(chyba, True), Function(n) n.EndsWith("faktura.xml"))
+            ' The local side is a folder (ending in a separator); the file keeps its name.
+            Dim spat = Path.Combine(p.Adresar, "spat") & Path.DirectorySeparatorChar
+            Directory.CreateDirectory(spat)
+            Assert.True(prenos.DownloadFile(spat, "faktura.xml", chyba), chyba)
+            Assert.Equal("<faktura cislo=""1""/>", File.ReadAllText(Path.Combine(spat, "faktura.xml")))
+            Assert.True(prenos.DeleteFile("faktura.xml", chyba), chyba)
+            Assert.False(File.Exists(Path.Combine(server.Root, "faktura.xml")))
+        End Using
+    End Sub
+
 End Class
