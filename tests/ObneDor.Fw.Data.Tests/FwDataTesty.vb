@@ -202,4 +202,31 @@ Public Class FwDataTesty
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DavkovyAuditLogZapisujeZapisovacNaServeri()
+        Using server = ServerDatabazy.PostgreSql(), p As New Prostredie(eXPOProviders.PostgreSQL, server)
+            p.Prihlas("admin")
+            Dim oid As Guid
+            Using uow As New UnitOfWorkSun(p.App) With {.RezimAuditLogu = eRezimAuditLogu.Davkovy}
+                Assert.Equal(eRezimAuditLogu.Davkovy, p.App.RezimAuditLogu(uow))
+                Dim k As New tKategoriaPrilohy(uow) With {.Nazov = "Zmluvy"}
+                uow.CommitChanges()
+                oid = k.Oid
+                k.Nazov = "Faktúry"
+                uow.CommitChanges()
+            End Using
+            Assert.True(p.App.AuditLogZapisovac.Flush())
+            Using uow As New UnitOfWorkSun(p.App)
+                Assert.Contains(New XPCollection(Of tAuditLog)(uow, CriteriaOperator.Parse("ObjektOid = ?", oid)), Function(z) z.ZmenenePolia IsNot Nothing AndAlso z.ZmenenePolia.Contains("Faktúry"))
+            End Using
+            p.App.NastavAuditLogZapisovac(Nothing)
+        End Using
+        ' On SQLite a batch request is written synchronously.
+        Using p As New Prostredie()
+            Using uow As New UnitOfWorkSun(p.App) With {.RezimAuditLogu = eRezimAuditLogu.Davkovy}
+                Assert.Equal(eRezimAuditLogu.Synchronny, p.App.RezimAuditLogu(uow))
+            End Using
+        End Using
+    End Sub
+
 End Class

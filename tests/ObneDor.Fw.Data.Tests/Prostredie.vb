@@ -32,7 +32,8 @@ Public Class Prostredie
             Zaznam = New tDatoveProstredie(UowDP) With {.Nazov = "Test", .XpoProvider = provider, .Server = "127.0.0.1", .Databaza = "firma",
                 .DbUzivatel = If(provider = eXPOProviders.PostgreSQL, "postgres", "root"), .DbHeslo = "", .DalsieNastavenie = $"port={server.Port}"}
         End If
-        App.NastavDefaultDataLayerSun(ConnectionSun.DajConnectionString(Zaznam), AutoCreateOption.DatabaseAndSchema)
+        App.SpolocneAppData.ConnectStringSun = ConnectionSun.DajConnectionString(Zaznam)
+        App.NastavDefaultDataLayerSun(App.SpolocneAppData.ConnectStringSun, AutoCreateOption.DatabaseAndSchema)
     End Sub
 
     ' The login: the user's record (created here) becomes the application's current user.
