@@ -229,4 +229,21 @@ Public Class FwDataTesty
         End Using
     End Sub
 
+    <Fact>
+    Public Sub KonverziaNovejDatabazy()
+        Using p As New Prostredie()
+            p.Prihlas("admin")
+            Using k As New Konverzie(p.App, EcoSpustit.Vsetko)
+                k.Konvertuj()
+            End Using
+            Using uow As New UnitOfWorkSun(p.App)
+                ' The catalogue of rights is filled and the data carry the version the program needs.
+                Assert.NotNull(Opravnenie.DajTypOpravnenia(uow, "EditovatDatoveProstredie"))
+                Dim nastavenia = New XPCollection(Of tNastaveniaGlobal)(uow).Single()
+                Assert.Equal(p.App.SpolocneAppData.PotrebnaVerziaDat, nastavenia.VerziaDat)
+                Assert.Equal(Today, nastavenia.DatumPosledKonverzie.Date)
+            End Using
+        End Using
+    End Sub
+
 End Class

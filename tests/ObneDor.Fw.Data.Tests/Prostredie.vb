@@ -32,6 +32,9 @@ Public Class Prostredie
             Zaznam = New tDatoveProstredie(UowDP) With {.Nazov = "Test", .XpoProvider = provider, .Server = "127.0.0.1", .Databaza = "firma",
                 .DbUzivatel = If(provider = eXPOProviders.PostgreSQL, "postgres", "root"), .DbHeslo = "", .DalsieNastavenie = $"port={server.Port}"}
         End If
+        UowDP.CommitChanges()
+        App.AktualneDatoveProstredie = Zaznam
+        App.AktualneSDatoveProstredie.ConnectionStringPreDatoveProstredie = SQLiteConnectionProvider.GetConnectionString(Path.Combine(Adresar, "DatoveProstredia.db"))
         App.SpolocneAppData.ConnectStringSun = ConnectionSun.DajConnectionString(Zaznam)
         App.NastavDefaultDataLayerSun(App.SpolocneAppData.ConnectStringSun, AutoCreateOption.DatabaseAndSchema)
     End Sub

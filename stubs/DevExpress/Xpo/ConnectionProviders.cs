@@ -326,7 +326,7 @@ namespace DevExpress.Xpo.DB
         public virtual void CreatePrimaryKey(DBTable table) { }
         public virtual void CreateIndex(DBTable table, DBIndex index)
         {
-            var name = index.Name ?? ("i" + string.Join("", index.Columns) + "_" + table.Name);
+            var name = index.Name ?? ("i" + string.Join("", index.Columns.Cast<string>()) + "_" + table.Name);
             if (name.Length > 60) name = name.Substring(0, 52) + ((uint)name.GetHashCode()).ToString("x8");
             ExecuteSqlSchemaUpdate("Index", name, table.Name, "create " + (index.IsUnique ? "unique " : "") + "index " + FormatConstraint(name) + " on " + FormatTableSafe(table) + " (" + string.Join(",", index.Columns.Cast<string>().Select(FormatColumnSafe)) + ")");
         }
