@@ -246,4 +246,19 @@ Public Class FwDataTesty
         End Using
     End Sub
 
+    <Fact>
+    Public Sub WebovaDatovaVrstvaCitaDataProstredia()
+        Using p As New Prostredie()
+            p.Prihlas("jano")
+            ' The web part opens the same database through its own data layer.
+            Dim web As New AplikaciaData(eAplikaciaTyp.Data, New SpolocneAppData()) With {.ROT = p.App.ROT}
+            web.NastavDefaultDataLayerSun(WebXpoHelper.VratNovyDataLayer(web, p.App.SpolocneAppData.ConnectStringSun))
+            Using uow As New UnitOfWorkSun(web) With {.RezimAuditLogu = eRezimAuditLogu.Davkovy}
+                Assert.NotNull(uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", "jano")))
+                ' A web application always writes its audit log synchronously.
+                Assert.Equal(eRezimAuditLogu.Synchronny, web.RezimAuditLogu(uow))
+            End Using
+        End Using
+    End Sub
+
 End Class
