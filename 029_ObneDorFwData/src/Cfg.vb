@@ -14,6 +14,8 @@ Public Class Cfg
     Public Property CestaDatoveProstredia As String = String.Empty
     Public Property TimeoutNasobok As Integer = 0
     Public Property TimeOut As Integer = 0
+    ''' <summary>Address of the monitor web service (licences, update and error reports); empty keeps the built-in one.</summary>
+    Public Property EswWebServiceUrl As String = String.Empty
 
     Public Sub Dispose() Implements IDisposable.Dispose
     End Sub

@@ -1825,6 +1825,8 @@ Public Class SpolocneAppData
     ''' <remarks></remarks>
     Public ReadOnly Property EswWebServiceUrl() As String
         Get
+            ' Aplikacia.cfg may point the service elsewhere (e.g. at this machine).
+            If Not String.IsNullOrEmpty(oAplikaciaData?.AplikaciaCfg?.EswWebServiceUrl) Then Return oAplikaciaData.AplikaciaCfg.EswWebServiceUrl
             ' Recomputed on every read, so a change of ObneDorDat takes effect at once.
             ' Running from Visual Studio selects the local endpoint only when ObneDorDat is
             ' False; ObneDorDat True always selects the internal endpoint.

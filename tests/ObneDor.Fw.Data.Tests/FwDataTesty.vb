@@ -261,4 +261,26 @@ Public Class FwDataTesty
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MonitorPrijmeHlasenieChybyALicenciuOdmietne()
+        Using p As New Prostredie()
+            ' As the error window does: the worker stays alive until the report is sent.
+            Dim moni As New MonitorBackgroundWorker(p.App)
+            moni.ZapisChybu("1.0", "Chyba 12", "NullReferenceException", eAplikaciaTyp.Data)
+            Dim koniec = Now.AddSeconds(10)
+            While p.Monitor.Hlasenia.Count = 0 AndAlso Now < koniec
+                Threading.Thread.Sleep(100)
+            End While
+            Dim hlasenie = Assert.Single(p.Monitor.Hlasenia)
+            Assert.Equal("ZapisChybu", hlasenie.Operacia)
+            Assert.Equal("Chyba 12", hlasenie.Parametre("Chyba1"))
+            Assert.Equal(CInt(eAplikaciaTyp.Data).ToString(), hlasenie.Parametre("AplikaciaTyp"))
+            ' A licence is never granted by the stand-in.
+            Using klient As New EswWebService.EswMonitor() With {.Url = p.App.SpolocneAppData.EswWebServiceUrl}
+                Dim odmietnutie = Assert.ThrowsAny(Of Web.Services.Protocols.SoapException)(Function() klient.ZistiRegistraciu("12345678"))
+                Assert.Contains("zamietnut", odmietnutie.Message)
+            End Using
+        End Using
+    End Sub
+
 End Class

@@ -11,6 +11,8 @@ Public Class Prostredie
     Public ReadOnly Zaznam As tDatoveProstredie
     Public ReadOnly AppDP As AplikaciaData
     Public ReadOnly UowDP As UnitOfWorkSun
+    ' The maker's monitor service, here on this machine; Aplikacia.cfg points the program at it.
+    Public ReadOnly Monitor As New EswMonitorStandIn.MonitorServer()
 
     Public Sub New()
         Me.New(eXPOProviders.SQLite, Nothing)
@@ -20,6 +22,7 @@ Public Class Prostredie
     Public Sub New(provider As eXPOProviders, server As ServerDatabazy)
         Directory.CreateDirectory(Adresar)
         App = New AplikaciaData(eAplikaciaTyp.Data, New SpolocneAppData())
+        App.AplikaciaCfg.EswWebServiceUrl = Monitor.Url
         ' The year and period the user works in (chosen after login).
         App.ROT = New AppRokObdobieTyp With {.AppRok = New AppRok With {.Rok = Now.Year.ToString()}, .Obdobie = Now.Month, .Aplikacia = eAplikaciaTyp.Data}
         ' A SQLite environment keeps the database file's path in Databaza. Its own record lives in a unit of work of its own (DatoveProstredia.db).
@@ -51,6 +54,7 @@ Public Class Prostredie
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Monitor.Dispose()
         Try
             App.Dispose()
         Catch
