@@ -283,4 +283,29 @@ Public Class FwDataTesty
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ZmazanyZaznamOstaneDoTvrdehoVymazu()
+        Using p As New Prostredie()
+            p.Prihlas("admin")
+            Using uow As New UnitOfWorkSun(p.App)
+                Dim k As New tKategoriaPrilohy(uow) With {.Nazov = "Zmluvy"}
+                k.PodKategoria.Add(New tpodKategoriaPrilohy(uow) With {.Nazov = "Nájomné"})
+                uow.CommitChanges()
+                k.Delete()
+                uow.CommitChanges()
+            End Using
+            Using uow As New UnitOfWorkSun(p.App)
+                ' Deleted with its aggregated subcategory, but kept (marked by GCRecord) until purged.
+                Assert.Empty(New XPCollection(Of tKategoriaPrilohy)(uow))
+                Assert.Empty(New XPCollection(Of tpodKategoriaPrilohy)(uow))
+                Assert.Equal(1L, Convert.ToInt64(uow.ExecuteScalar("SELECT count(*) FROM tKategoriaPrilohy WHERE GCRecord IS NOT NULL")))
+            End Using
+            p.App.SpolocneAppData.TvrdePurgeDelete()
+            Using uow As New UnitOfWorkSun(p.App)
+                Assert.Equal(0L, Convert.ToInt64(uow.ExecuteScalar("SELECT count(*) FROM tKategoriaPrilohy")))
+                Assert.Equal(0L, Convert.ToInt64(uow.ExecuteScalar("SELECT count(*) FROM tpodKategoriaPrilohy")))
+            End Using
+        End Using
+    End Sub
+
 End Class

@@ -539,7 +539,9 @@ namespace DevExpress.Xpo
             {
                 EnsureSchema(ci);
                 var del = new DeleteStatement(ci.Table, "N0") { Condition = new UnaryOperator(UnaryOperatorType.Not, new UnaryOperator(UnaryOperatorType.IsNull, new QueryOperand("GCRecord", null))) };
-                var n = System.Convert.ToInt32(ExecuteScalar("select count(*) from " + ((ISqlGeneratorFormatter)ConnectionProvider).FormatTable("", ci.TableName) + " where GCRecord is not null"));
+                var cp = ConnectionProvider; while (cp is STASafeDataStore sta) cp = sta.DataStore;
+                var fmt = cp as ISqlGeneratorFormatter;
+                var n = System.Convert.ToInt32(ExecuteScalar("select count(*) from " + (fmt != null ? fmt.FormatTable("", ci.TableName) : ci.TableName) + " where GCRecord is not null"));
                 if (n > 0) DataLayer.ModifyData(del);
                 purged += n; processed += n;
             }
