@@ -61,6 +61,10 @@ Public Class FwDataTesty
             End Using
             Using uow As New UnitOfWorkSun(p.App)
                 Dim u = uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", "eva"))
+                ' Users and groups share one table; each collection holds only its own class.
+                Assert.Equal("Uctovnici", Assert.Single(New XPCollection(Of tUzivatelSkupina)(uow)).LoginMeno)
+                Assert.Equal("eva", Assert.Single(New XPCollection(Of tUzivatel)(uow)).LoginMeno)
+                Assert.IsType(Of tUzivatelSkupina)(u.Skupina)
                 Dim pravo = Opravnenie.NajdiOpravnenie(u, "EditovatDatoveProstredie")
                 Assert.Equal(ePristup.Skupina, pravo.Pristup)
                 Assert.Equal(ePristup.Povolené, pravo.AktualnyPristup)
@@ -304,6 +308,33 @@ Public Class FwDataTesty
             Using uow As New UnitOfWorkSun(p.App)
                 Assert.Equal(0L, Convert.ToInt64(uow.ExecuteScalar("SELECT count(*) FROM tKategoriaPrilohy")))
                 Assert.Equal(0L, Convert.ToInt64(uow.ExecuteScalar("SELECT count(*) FROM tpodKategoriaPrilohy")))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExportDatovehoProstrediaNaServer()
+        Using p As New Prostredie(), server = ServerDatabazy.PostgreSql()
+            p.Prihlas("admin")
+            Using uow As New UnitOfWorkSun(p.App)
+                Dim k As New tKategoriaPrilohy(uow) With {.Nazov = "Zmluvy"}
+                k.PodKategoria.Add(New tpodKategoriaPrilohy(uow) With {.Nazov = "Nájomné"})
+                uow.CommitChanges()
+            End Using
+            ' The target environment as the user picks it in the export window.
+            Dim ciel As New tDatoveProstredie(p.UowDP) With {.Nazov = "Server", .XpoProvider = eXPOProviders.PostgreSQL, .Server = "127.0.0.1", .Databaza = "export",
+                .DbUzivatel = "postgres", .DbHeslo = "", .DalsieNastavenie = $"port={server.Port}"}
+            Dim store = XpoDefault.GetConnectionProvider(ConnectionSun.DajConnectionString(ciel), AutoCreateOption.DatabaseAndSchema)
+            ' As the export window sets it up.
+            Dim export As New Export(GetType(UnitOfWorkSun), store, p.App, Path.Combine(p.Adresar, "export.log"), False) With {.VybraneDatoveProstredie = ciel, .swImp = New Stopwatch()}
+            export.Exportuj()
+            Dim cielova As New AplikaciaData(eAplikaciaTyp.Data, New SpolocneAppData()) With {.ROT = p.App.ROT}
+            cielova.NastavDefaultDataLayerSun(ConnectionSun.DajConnectionString(ciel), AutoCreateOption.SchemaAlreadyExists)
+            Using uow As New UnitOfWorkSun(cielova)
+                Dim k = Assert.Single(New XPCollection(Of tKategoriaPrilohy)(uow))
+                Assert.Equal("Zmluvy", k.Nazov)
+                Assert.Equal("Nájomné", Assert.Single(k.PodKategoria.Cast(Of tpodKategoriaPrilohy)).Nazov)
+                Assert.NotNull(uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", "admin")))
             End Using
         End Using
     End Sub

@@ -131,6 +131,29 @@ namespace DevExpress.Xpo.Metadata
         public string AssemblyName => ClassType.Assembly.GetName().Name;
         public string TableName { get; protected set; }
         public XPClassInfo BaseClass { get; protected set; }
+        /// <summary>The ObjectType service member of a class whose table holds rows of several classes (MapInheritance ParentTable).</summary>
+        public XPMemberInfo ObjectTypeMember { get; private set; }
+        internal void EnsureObjectTypeField()
+        {
+            if (ObjectTypeMember != null || !IsPersistent) return;
+            var f = new Helpers.ObjectTypeField(this); ObjectTypeMember = f; OwnMembers.Add(f);
+            if (Table != null && Table.GetColumn(Helpers.ObjectTypeField.StaticName) == null)
+            {
+                Table.Columns.Add(new DBColumn(Helpers.ObjectTypeField.StaticName, false, null, 0, DBColumnType.Int32));
+                Table.Indexes.Add(new DBIndex(new[] { Helpers.ObjectTypeField.StaticName }, false));
+            }
+        }
+        static readonly Dictionary<Assembly, Type[]> parentTableTypes = new Dictionary<Assembly, Type[]>();
+        /// <summary>Classes of the type's assembly that derive from it and keep their rows in its table.</summary>
+        internal static IEnumerable<Type> ParentTableDescendants(Type type)
+        {
+            Type[] all;
+            lock (parentTableTypes)
+                if (!parentTableTypes.TryGetValue(type.Assembly, out all))
+                    parentTableTypes[type.Assembly] = all = XPDictionary.SafeTypes(type.Assembly).Where(t => IsPersistentCapable(t) && !t.IsDefined(typeof(NonPersistentAttribute), false)
+                        && t.GetCustomAttributes(typeof(MapInheritanceAttribute), true).Cast<MapInheritanceAttribute>().FirstOrDefault()?.MapType == MapInheritanceType.ParentTable).ToArray();
+            return all.Where(t => t != type && type.IsAssignableFrom(t));
+        }
         public XPClassInfo PersistentBaseClass { get { var b = BaseClass; while (b != null && !b.IsPersistent) b = b.BaseClass; return b; } }
         public bool IsPersistent { get; protected set; }
         public bool IsAbstract => ClassType.IsAbstract;
@@ -222,6 +245,16 @@ namespace DevExpress.Xpo.Metadata
             // sort: key first
             if (KeyProperty != null) { OwnMembers.Remove(KeyProperty); OwnMembers.Insert(0, KeyProperty); }
             if (IsPersistent && KeyProperty != null) BuildTable();
+            // A table shared by a class and its ParentTable descendants tells its rows apart by ObjectType.
+            if (IsPersistent && Table != null)
+            {
+                if (mi != null && mi.MapType == MapInheritanceType.ParentTable && PersistentBaseClass != null)
+                {
+                    EnsureObjectTypeField();
+                    for (var b = PersistentBaseClass; b != null && string.Equals(b.TableName, TableName, StringComparison.OrdinalIgnoreCase); b = b.PersistentBaseClass) b.EnsureObjectTypeField();
+                }
+                else if (ParentTableDescendants(type).Any()) EnsureObjectTypeField();
+            }
         }
         void BuildTable()
         {

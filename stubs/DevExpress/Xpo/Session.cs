@@ -290,6 +290,31 @@ namespace DevExpress.Xpo
         }
 
         // ---------- loading
+        // ---------- classes sharing one table (ObjectType)
+        readonly Dictionary<string, int> typeOids = new Dictionary<string, int>();
+        internal int TypeOid(XPClassInfo ci)
+        {
+            if (!typeOids.TryGetValue(ci.FullName, out var id)) { id = GetObjectType(ci).Oid; typeOids[ci.FullName] = id; }
+            return id;
+        }
+        XPClassInfo ClassOfTypeOid(int oid)
+        {
+            var name = typeOids.FirstOrDefault(kv => kv.Value == oid).Key ?? (GetObjectByKey(typeof(XPObjectType), oid) as XPObjectType)?.TypeName;
+            return name == null ? null : Dictionary.Classes.FirstOrDefault(c => c.FullName == name);
+        }
+        /// <summary>Rows of the class and of its descendants in the same table; the table's own class also takes rows without a type.</summary>
+        CriteriaOperator TypeCondition(XPClassInfo ci)
+        {
+            if (ci.ObjectTypeMember == null) return null;
+            foreach (var t in XPClassInfo.ParentTableDescendants(ci.ClassType)) Dictionary.QueryClassInfo(t);
+            var classes = Dictionary.Classes.Where(c => c.IsPersistent && c.ObjectTypeMember != null && string.Equals(c.TableName, ci.TableName, StringComparison.OrdinalIgnoreCase) && c.IsAssignableTo(ci)).ToList();
+            if (!classes.Contains(ci)) classes.Add(ci);
+            CriteriaOperator cond = new InOperator(new OperandProperty(DevExpress.Xpo.Metadata.Helpers.ObjectTypeField.StaticName), classes.Select(c => (CriteriaOperator)new OperandValue(TypeOid(c))));
+            var b = ci.PersistentBaseClass;
+            if (b == null || !string.Equals(b.TableName, ci.TableName, StringComparison.OrdinalIgnoreCase)) cond = CriteriaOperator.Or(cond, new NullOperator(DevExpress.Xpo.Metadata.Helpers.ObjectTypeField.StaticName));
+            return cond;
+        }
+
         internal List<object> LoadObjectsCore(ObjectsQuery q)
         {
             var ci = q.ClassInfo;
@@ -298,7 +323,7 @@ namespace DevExpress.Xpo
             var st = new SelectStatement(ci.Table, "N0");
             var members = ci.PersistentProperties.Where(m => ci.Table.GetColumn(m.MappingField) != null).ToList();
             foreach (var m in members) st.Operands.Add(new QueryOperand(m.MappingField, "N0"));
-            st.Condition = conv.Root(q.Criteria, q.CollectionCriteriaPatcher.SelectDeleted);
+            st.Condition = conv.Root(CriteriaOperator.And(q.Criteria, TypeCondition(ci)), q.CollectionCriteriaPatcher.SelectDeleted);
             if (q.Sorting != null) foreach (var s in q.Sorting) st.SortProperties.Add(new SortingColumn(conv.Convert(s.Property), s.Direction));
             st.SkipSelectedRecords = q.SkipSelectedRecords; st.TopSelectedRecords = q.TopSelectedRecords;
             conv.Attach(st);
@@ -316,6 +341,13 @@ namespace DevExpress.Xpo
                 var pbx = existing as PersistentBase;
                 if (pbx == null || (pbx.modifiedOld.Count == 0 && !toSave.Contains(existing) && !pbx.IsDeleted)) Fill(existing, members, values);
                 return existing;
+            }
+            if (ci.ObjectTypeMember != null)
+            {
+                // A row of a derived class sharing the table is loaded as that class.
+                var ti = members.IndexOf(ci.ObjectTypeMember);
+                var real = ti >= 0 && values[ti] != null && !(values[ti] is DBNull) ? ClassOfTypeOid(System.Convert.ToInt32(values[ti])) : null;
+                if (real != null && real != ci && real.IsAssignableTo(ci)) return GetObjectByKey(real, key, true);
             }
             var obj = CreateObjectInternal(ci, true);
             identityMap[mk] = obj;
@@ -436,7 +468,7 @@ namespace DevExpress.Xpo
             var conv = new CriteriaToStatement(this, ci, "N0", null);
             var st = new SelectStatement(ci.Table, "N0");
             foreach (var p in properties) st.Operands.Add(conv.Convert(p));
-            st.Condition = conv.Root(q.Criteria, q.CollectionCriteriaPatcher.SelectDeleted);
+            st.Condition = conv.Root(CriteriaOperator.And(q.Criteria, TypeCondition(ci)), q.CollectionCriteriaPatcher.SelectDeleted);
             if (groupProperties != null) foreach (var g in groupProperties) st.GroupProperties.Add(conv.Convert(g));
             st.GroupCondition = conv.Convert(groupCriteria);
             if (q.Sorting != null) foreach (var s in q.Sorting) st.SortProperties.Add(new SortingColumn(conv.Convert(s.Property), s.Direction));
@@ -623,6 +655,7 @@ namespace DevExpress.Xpo
                     if (isNew)
                     {
                         if (key.MemberType == typeof(Guid) && (Guid)key.GetValue(o) == Guid.Empty) key.SetValue(o, Guid.NewGuid());
+                        if (ci.ObjectTypeMember != null && ci.ObjectTypeMember.GetValue(o) == null) ci.ObjectTypeMember.SetValue(o, TypeOid(ci));
                         var ins = new InsertStatement(ci.Table, "N0");
                         var members = GetPropertiesListForUpdateInsert(o, false, false);
                         if (key.IsIdentity) { ins.IdentityParameter = new ParameterValue(identities.Count); ins.IdentityColumn = key.MappingField; ins.IdentityColumnType = DBColumn.GetColumnType(key.StorageType); identities.Add(Tuple.Create(o, ins)); }
