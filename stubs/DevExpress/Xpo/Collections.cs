@@ -23,8 +23,16 @@ namespace DevExpress.Xpo
     public delegate void XPCollectionChangedEventHandler(object sender, XPCollectionChangedEventArgs e);
     [Flags] public enum CollectionBindingBehavior { AllowNone = 0, AllowNew = 1, AllowRemove = 2, AllowNewAndRemove = 3 }
 
-    public abstract class XPBaseCollection : Component, IList, IBindingList, ITypedList, ISessionProvider
+    public abstract class XPBaseCollection : Component, IList, IBindingList, ITypedList, ISessionProvider, IXPClassInfoAndSessionProvider
     {
+        XPClassInfo IXPClassInfoProvider.ClassInfo => ObjectClassInfo;
+        /// <summary>The members a grid shows by default for a class: its public persistent members and keys (no service fields).</summary>
+        public static System.Collections.Specialized.StringCollection GetDefaultDisplayableProperties(XPClassInfo info)
+        {
+            var res = new System.Collections.Specialized.StringCollection();
+            foreach (var m in info.Members.Where(m => m.IsPublic && !m.IsService && !m.IsCollection && (m.IsPersistent || m.IsAliased || m.IsKey))) res.Add(m.Name);
+            return res;
+        }
         protected readonly List<object> items = new List<object>();
         bool loaded;
         CriteriaOperator criteria, filter;
@@ -391,7 +399,8 @@ namespace DevExpress.Xpo
         public static IDataStore GetConnectionProvider(string connectionString, AutoCreateOption defaultAutoCreateOption, out IDisposable[] objectsToDisposeOnDisconnect)
         {
             var provider = ConnectionStringParser.Get(connectionString, DataStoreBase.XpoProviderTypeParameterName) ?? throw new ArgumentException("The connection string names no XpoProvider: " + connectionString);
-            return DataStoreBase.QueryDataStore(provider, connectionString, defaultAutoCreateOption, out objectsToDisposeOnDisconnect);
+            // As XPO does, the provider gets the connection string without its XpoProvider part.
+            return DataStoreBase.QueryDataStore(provider, ConnectionStringParser.Remove(connectionString, DataStoreBase.XpoProviderTypeParameterName), defaultAutoCreateOption, out objectsToDisposeOnDisconnect);
         }
         public static IDataStore GetConnectionProvider(System.Data.IDbConnection connection, AutoCreateOption autoCreateOption) => DataStoreBase.QueryDataStore(connection, autoCreateOption);
         public static IDataLayer GetDataLayer(string connectionString, AutoCreateOption defaultAutoCreateOption) => GetDataLayer(connectionString, Dictionary, defaultAutoCreateOption);
