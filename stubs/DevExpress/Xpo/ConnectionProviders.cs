@@ -316,7 +316,7 @@ namespace DevExpress.Xpo.DB
         {
             var cols = string.Join(",", table.Columns.Select(c => FormatColumnSafe(c.Name) + " " + GetSqlCreateColumnFullAttributes(table, c)));
             var keys = table.PrimaryKey != null && !table.Columns.Any(c => c.IsKey && c.IsIdentity) && table.PrimaryKey.Columns.Count > 0
-                ? ", constraint " + FormatConstraint("PK_" + table.Name) + " primary key (" + string.Join(",", table.PrimaryKey.Columns.Select(FormatColumnSafe)) + ")" : "";
+                ? ", constraint " + FormatConstraint("PK_" + table.Name) + " primary key (" + string.Join(",", table.PrimaryKey.Columns.Cast<string>().Select(FormatColumnSafe)) + ")" : "";
             ExecuteSqlSchemaUpdate("Table", table.Name, "", "create table " + FormatTableSafe(table) + " (" + cols + keys + ")");
         }
         public virtual void CreateColumn(DBTable table, DBColumn column)
@@ -326,9 +326,9 @@ namespace DevExpress.Xpo.DB
         public virtual void CreatePrimaryKey(DBTable table) { }
         public virtual void CreateIndex(DBTable table, DBIndex index)
         {
-            var name = index.Name ?? ("i" + string.Join("", index.Columns) + "_" + table.Name);
+            var name = index.Name ?? ("i" + string.Join("", index.Columns.Cast<string>()) + "_" + table.Name);
             if (name.Length > 60) name = name.Substring(0, 52) + ((uint)name.GetHashCode()).ToString("x8");
-            ExecuteSqlSchemaUpdate("Index", name, table.Name, "create " + (index.IsUnique ? "unique " : "") + "index " + FormatConstraint(name) + " on " + FormatTableSafe(table) + " (" + string.Join(",", index.Columns.Select(FormatColumnSafe)) + ")");
+            ExecuteSqlSchemaUpdate("Index", name, table.Name, "create " + (index.IsUnique ? "unique " : "") + "index " + FormatConstraint(name) + " on " + FormatTableSafe(table) + " (" + string.Join(",", index.Columns.Cast<string>().Select(FormatColumnSafe)) + ")");
         }
         public virtual void CreateForeignKey(DBTable table, DBForeignKey fk) { }
         protected string FormatTableSafe(DBTable table) => FormatTable(ComposeSafeSchemaName(table.Name), ComposeSafeTableName(table.Name));
@@ -638,6 +638,18 @@ namespace DevExpress.Xpo.DB
             return new MySqlConnectionProvider(c, autoCreateOption);
         }
         public static void Register() { RegisterDataStoreProvider(XpoProviderTypeString, CreateProviderFromString); }
+        /// <summary>Creates the database on the server (connected without one), then opens it.</summary>
+        protected override void CreateDataBase()
+        {
+            var db = Connection.Database;
+            var cs = ConnectionStringParser.Remove(Connection.ConnectionString, "database", "initial catalog");
+            using (var c = (IDbConnection)Activator.CreateInstance(Connection.GetType(), cs))
+            {
+                c.Open();
+                using (var cmd = c.CreateCommand()) { cmd.CommandText = "CREATE DATABASE IF NOT EXISTS `" + db.Replace("`", "``") + "` CHARACTER SET utf8mb4"; cmd.ExecuteNonQuery(); }
+            }
+            base.CreateDataBase();
+        }
         protected override string IdentitySql => "select LAST_INSERT_ID()";
         protected override string IdentityColumnDefinition => "auto_increment primary key";
         protected override string GetSqlCreateColumnFullAttributes(DBTable table, DBColumn column, bool forTableCreate)
