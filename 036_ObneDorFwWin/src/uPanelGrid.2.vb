@@ -28,7 +28,7 @@ Partial Public Class uPanelGrid
     ''' Vytvori novu instanciu queryhelpra
     ''' </summary>
     ''' <param name="lQueryHelper">Sablona queryhelpra - mala by sa vytvaret startovacim formularom pre grid</param>
-    Public Overridable Sub InitAsParent(lQueryHelper As QueryHelper, luow As UnitOfWorkSun, lDataObjectType As Type, editForm As Type, lAplikaciaWin As AplikaciaWin, lparams As Object, Optional lLenPrehlad As Boolean = False, Optional DalsiPanel As Boolean = False)
+    Public Overridable Overloads Sub InitAsParent(lQueryHelper As QueryHelper, luow As UnitOfWorkSun, lDataObjectType As Type, editForm As Type, lAplikaciaWin As AplikaciaWin, lparams As Object, Optional lLenPrehlad As Boolean = False, Optional DalsiPanel As Boolean = False)
         IsLinqDatasource = True
         QueryHelper = lQueryHelper
         oPomocnyObjekt = lparams
