@@ -12,6 +12,8 @@ namespace DevExpress.Xpo.Metadata
 {
     public abstract class XPDictionary
     {
+        /// <summary>Custom criteria functions registered for this dictionary (none are registered here).</summary>
+        public System.Collections.ICollection CustomFunctionOperators { get; } = new List<object>();
         readonly ConcurrentDictionary<Type, XPClassInfo> classes = new ConcurrentDictionary<Type, XPClassInfo>();
         public XPClassInfo GetClassInfo(Type classType)
         {
@@ -81,6 +83,18 @@ namespace DevExpress.Xpo.Metadata
         public MemberInfoCollection(XPClassInfo owner, params XPMemberInfo[] members) { AddRange(members); }
         public MemberInfoCollection(XPClassInfo owner, string[] names) { foreach (var n in names) Add(owner.GetMember(n)); }
         public static MemberInfoCollection ParsePath(XPClassInfo ci, string path) => ParsePersistentPath(ci, path);
+        /// <summary>The last member of a member path, Nothing when a part is not found.</summary>
+        public static XPMemberInfo FindMember(XPClassInfo ci, string path)
+        {
+            XPMemberInfo m = null;
+            foreach (var part in path.Split('.'))
+            {
+                if (ci == null) return null;
+                m = ci.FindMember(part); if (m == null) return null;
+                ci = m.IsCollection ? m.CollectionElementType : m.ReferenceType;
+            }
+            return m;
+        }
         public static MemberInfoCollection ParsePersistentPath(XPClassInfo ci, string path)
         {
             var res = new MemberInfoCollection(ci);
@@ -117,6 +131,29 @@ namespace DevExpress.Xpo.Metadata
         public string AssemblyName => ClassType.Assembly.GetName().Name;
         public string TableName { get; protected set; }
         public XPClassInfo BaseClass { get; protected set; }
+        /// <summary>The ObjectType service member of a class whose table holds rows of several classes (MapInheritance ParentTable).</summary>
+        public XPMemberInfo ObjectTypeMember { get; private set; }
+        internal void EnsureObjectTypeField()
+        {
+            if (ObjectTypeMember != null || !IsPersistent) return;
+            var f = new Helpers.ObjectTypeField(this); ObjectTypeMember = f; OwnMembers.Add(f);
+            if (Table != null && Table.GetColumn(Helpers.ObjectTypeField.StaticName) == null)
+            {
+                Table.Columns.Add(new DBColumn(Helpers.ObjectTypeField.StaticName, false, null, 0, DBColumnType.Int32));
+                Table.Indexes.Add(new DBIndex(new[] { Helpers.ObjectTypeField.StaticName }, false));
+            }
+        }
+        static readonly Dictionary<Assembly, Type[]> parentTableTypes = new Dictionary<Assembly, Type[]>();
+        /// <summary>Classes of the type's assembly that derive from it and keep their rows in its table.</summary>
+        internal static IEnumerable<Type> ParentTableDescendants(Type type)
+        {
+            Type[] all;
+            lock (parentTableTypes)
+                if (!parentTableTypes.TryGetValue(type.Assembly, out all))
+                    parentTableTypes[type.Assembly] = all = XPDictionary.SafeTypes(type.Assembly).Where(t => IsPersistentCapable(t) && !t.IsDefined(typeof(NonPersistentAttribute), false)
+                        && t.GetCustomAttributes(typeof(MapInheritanceAttribute), true).Cast<MapInheritanceAttribute>().FirstOrDefault()?.MapType == MapInheritanceType.ParentTable).ToArray();
+            return all.Where(t => t != type && type.IsAssignableFrom(t));
+        }
         public XPClassInfo PersistentBaseClass { get { var b = BaseClass; while (b != null && !b.IsPersistent) b = b.BaseClass; return b; } }
         public bool IsPersistent { get; protected set; }
         public bool IsAbstract => ClassType.IsAbstract;
@@ -134,6 +171,8 @@ namespace DevExpress.Xpo.Metadata
         public ICollection<XPMemberInfo> CollectionProperties => OwnMembers.Where(m => m.IsAssociationList).ToList();
         public ICollection<XPMemberInfo> AssociationListProperties => CollectionProperties;
         public XPMemberInfo FindMember(string name) => OwnMembers.FirstOrDefault(m => m.Name == name) ?? OwnMembers.FirstOrDefault(m => string.Equals(m.Name, name, StringComparison.OrdinalIgnoreCase));
+        /// <summary>Reads the class's members (and other public properties) of an object when a criteria expression is evaluated on it.</summary>
+        public DevExpress.Data.Filtering.Helpers.EvaluatorContextDescriptor GetEvaluatorContextDescriptor() => new DevExpress.Data.Filtering.Helpers.EvaluatorContextDescriptorDefault(ClassType);
         public XPMemberInfo GetMember(string name) => FindMember(name) ?? throw new ArgumentException("Member '" + name + "' not found in " + FullName);
         public XPMemberInfo GetPersistentMember(string name) { var m = FindMember(name); return m != null && m.IsPersistent ? m : null; }
         public bool IsAssignableTo(XPClassInfo other) => other != null && other.ClassType.IsAssignableFrom(ClassType);
@@ -206,6 +245,16 @@ namespace DevExpress.Xpo.Metadata
             // sort: key first
             if (KeyProperty != null) { OwnMembers.Remove(KeyProperty); OwnMembers.Insert(0, KeyProperty); }
             if (IsPersistent && KeyProperty != null) BuildTable();
+            // A table shared by a class and its ParentTable descendants tells its rows apart by ObjectType.
+            if (IsPersistent && Table != null)
+            {
+                if (mi != null && mi.MapType == MapInheritanceType.ParentTable && PersistentBaseClass != null)
+                {
+                    EnsureObjectTypeField();
+                    for (var b = PersistentBaseClass; b != null && string.Equals(b.TableName, TableName, StringComparison.OrdinalIgnoreCase); b = b.PersistentBaseClass) b.EnsureObjectTypeField();
+                }
+                else if (ParentTableDescendants(type).Any()) EnsureObjectTypeField();
+            }
         }
         void BuildTable()
         {
