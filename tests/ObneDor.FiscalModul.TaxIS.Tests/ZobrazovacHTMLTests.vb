@@ -1,5 +1,7 @@
 Imports System.Windows.Forms
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class ZobrazovacHTMLTests
     ' Mono's WebBrowser has no engine, so the page itself is not rendered here; the viewer's own
     ' work (open with the receipt's HTML, close on its button) runs.
