@@ -1,5 +1,7 @@
 Imports WebServers.StandIn
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' The outside servers of the mail and SMS jobs, started on 127.0.0.1 for this test assembly:
 ''' the process's proxy setting points at the loopback proxy, and Gmail's SMTP name at the

@@ -1,3 +1,5 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' A SQLite data environment as the program joins it: a tDatoveProstredie record names the provider,
 ''' folder and database, ConnectionSun.DajConnectionString makes its connection string and
