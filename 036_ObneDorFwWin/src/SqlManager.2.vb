@@ -156,8 +156,8 @@ Partial Public Class SqlManager
         Me.PerformLayout()
     End Sub
 
-    Public Property SqlNaOtvorenie As String
-    Public Property ZdrojovyGrid As uPanelGrid
+    ' (declared in SqlManager.vb) Public Property SqlNaOtvorenie As String
+    ' (declared in SqlManager.vb) Public Property ZdrojovyGrid As uPanelGrid
     Private objekty As New List(Of SqlDbObjekt)
     Private historiaSql As New List(Of SqlHistoriaPolozka)
 

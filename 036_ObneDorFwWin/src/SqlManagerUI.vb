@@ -107,9 +107,9 @@ Partial Public Class SqlManager
             Return True
         End Function
 
-        Private zoznamPozadovany As Boolean
-        Private odmietnutyText As String
-        Private odmietnutaPozicia As Integer
+        ' (declared in SqlTextEditor.vb) Private zoznamPozadovany As Boolean
+        ' (declared in SqlTextEditor.vb) Private odmietnutyText As String
+        ' (declared in SqlTextEditor.vb) Private odmietnutaPozicia As Integer
         ''' <summary>
         ''' Kept sorted so that First and Min in the F2 handler give the next bookmark and the wrap
         ''' target.

@@ -195,7 +195,7 @@ Partial Public Class bMDIMain : Inherits bXtraForm
 #Region "Sysytemové hodnoty"
     Dim oTaskbarAssistant As New DevExpress.Utils.Taskbar.TaskbarAssistant()
     Public Property lListenForm As bXtraForm = Nothing
-    Public Property TreeMdiList As MenuStrip = Nothing
+    ' (declared in bMDIMain.3.vb as the tree list) Public Property TreeMdiList As MenuStrip = Nothing
     Public Property BNavBarControl1 As DevExpress.XtraNavBar.NavBarControl = Nothing
     Public Property ShowProgressForm As Boolean = False
     Public Property Problem As Boolean = False

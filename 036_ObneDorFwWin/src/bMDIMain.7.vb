@@ -415,8 +415,8 @@ Partial Public Class bMDIMain
         Public FormType As Type
         Public FormParam As ObneDor.Fw.Win.FormParam
         Public FormCaption As String
-        Public FormImage As Drawing.Image
-        Public FormImageBW As Drawing.Image
+        Public FormImage As System.Drawing.Image
+        Public FormImageBW As System.Drawing.Image
         Private _NavBar As String
         ''' <summary>
         ''' Setting NavBar always recomputes TypApp, overwriting any value assigned to TypApp
@@ -439,7 +439,7 @@ Partial Public Class bMDIMain
         Sub New()
         End Sub
 
-        Sub New(ByVal lFormType As Type, lFormCaption As String, lFormImage As Drawing.Image, ByVal lNavBar As String, ByVal lParentGroup As String, ByVal lParentGroupLink As String, Optional ByVal lFormParam As FormParam = Nothing)
+        Sub New(ByVal lFormType As Type, lFormCaption As String, lFormImage As System.Drawing.Image, ByVal lNavBar As String, ByVal lParentGroup As String, ByVal lParentGroupLink As String, Optional ByVal lFormParam As FormParam = Nothing)
             ' In design mode the constructor leaves every field at its default.
             If Systemove.IsDesignMode Then
                 Exit Sub
@@ -447,7 +447,7 @@ Partial Public Class bMDIMain
             SetProperties(lFormType, lFormCaption, lFormImage, lNavBar, lParentGroup, lParentGroupLink, lFormParam)
         End Sub
 
-        Public Shared Function GetFormImage(ByVal lFormType As Type) As Drawing.Image
+        Public Shared Function GetFormImage(ByVal lFormType As Type) As System.Drawing.Image
             Dim Okno As Okno = GetFormByType(lFormType)
             If IsNothing(Okno) = False Then
                 Return Okno.FormImage
@@ -455,7 +455,7 @@ Partial Public Class bMDIMain
             Return Nothing
         End Function
 
-        Public Shared Function GetFormImage(ByVal lFormBarName As String) As Drawing.Image
+        Public Shared Function GetFormImage(ByVal lFormBarName As String) As System.Drawing.Image
             Dim Okno As Okno = GetFormByBarName(lFormBarName)
             If IsNothing(Okno) = False Then
                 Return Okno.FormImage
@@ -463,7 +463,7 @@ Partial Public Class bMDIMain
             Return Nothing
         End Function
 
-        Public Shared Function GetFormImageByFormName(ByVal lFormName As String) As Drawing.Image
+        Public Shared Function GetFormImageByFormName(ByVal lFormName As String) As System.Drawing.Image
             Dim Okno As Okno = GetFormByFormName(lFormName)
             If IsNothing(Okno) = False Then
                 Return Okno.FormImage
@@ -471,7 +471,7 @@ Partial Public Class bMDIMain
             Return Nothing
         End Function
 
-        Public Shared Function GetFormImageBWByFormName(ByVal lFormName As String) As Drawing.Image
+        Public Shared Function GetFormImageBWByFormName(ByVal lFormName As String) As System.Drawing.Image
             Dim Okno As Okno = GetFormByFormName(lFormName)
             If IsNothing(Okno) = False Then
                 Return Okno.FormImageBW

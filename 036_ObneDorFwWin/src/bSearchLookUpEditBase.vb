@@ -21,7 +21,7 @@ Imports DevExpress.Data.Filtering.Helpers
 Imports DevExpress.Data.Linq
 
 Imports System.ComponentModel
-<Drawing.ToolboxBitmap(GetType(SearchLookUpEdit))>
+<System.Drawing.ToolboxBitmap(GetType(SearchLookUpEdit))>
 <ToolboxItem(True)>
 Public Class bSearchLookUpEditBase
     Inherits SearchLookUpEdit

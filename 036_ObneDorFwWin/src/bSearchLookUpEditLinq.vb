@@ -2,7 +2,7 @@ Imports DevExpress.XtraEditors
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-<Drawing.ToolboxBitmap(GetType(DevExpress.XtraEditors.SearchLookUpEdit)), ComponentModel.ToolboxItem(True)>
+<System.Drawing.ToolboxBitmap(GetType(DevExpress.XtraEditors.SearchLookUpEdit)), ComponentModel.ToolboxItem(True)>
 Public Class bSearchLookUpEditLinq
     Inherits bSearchLookUpEditXno
 

@@ -2,7 +2,7 @@ Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
 Imports ObneDor.Fw.Base
 
-<Drawing.ToolboxBitmap(GetType(DevExpress.XtraEditors.TimeEdit)), ComponentModel.ToolboxItem(True)>
+<System.Drawing.ToolboxBitmap(GetType(DevExpress.XtraEditors.TimeEdit)), ComponentModel.ToolboxItem(True)>
 Public Class bTimeEdit
     Inherits DevExpress.XtraEditors.TimeEdit
 
