@@ -216,12 +216,14 @@ Public Class LayFormulara
                 SaveRestorePanel(lLayoutAction, ctrlLay, CType(lControls, uPanelGrid))
             ElseIf TypeOf lControls Is ContainerGridov = True Then
                 SaveRestorePanel(lLayoutAction, ctrlLay, CType(lControls, ContainerGridov))
+#If BiPanely Then ' the pivot, calendar and resource-tree panels are not in the build yet (README)
             ElseIf TypeOf lControls Is uPanelPivot = True Then
                 SaveRestorePanel(lLayoutAction, ctrlLay, CType(lControls, uPanelPivot))
             ElseIf TypeOf lControls Is uPanelKalendar = True Then
                 SaveRestorePanel(lLayoutAction, ctrlLay, CType(lControls, uPanelKalendar))
             ElseIf TypeOf lControls Is uPanelResourceTree = True Then
                 SaveRestorePanel(lLayoutAction, ctrlLay, CType(lControls, uPanelResourceTree))
+#End If
             ElseIf TypeOf lControls Is uPanelFreeTree = True Then
                 SaveRestorePanel(lLayoutAction, ctrlLay, CType(lControls, uPanelFreeTree))
             End If
@@ -244,12 +246,14 @@ Public Class LayFormulara
                             SaveRestorePanel(lLayoutAction, ctrlLay, CType(ctrlPrvok, uPanelGrid))
                         ElseIf TypeOf ctrlPrvok Is ContainerGridov = True Then
                             SaveRestorePanel(lLayoutAction, ctrlLay, CType(ctrlPrvok, ContainerGridov))
+#If BiPanely Then ' the pivot, calendar and resource-tree panels are not in the build yet (README)
                         ElseIf TypeOf ctrlPrvok Is uPanelPivot = True Then
                             SaveRestorePanel(lLayoutAction, ctrlLay, CType(ctrlPrvok, uPanelPivot))
                         ElseIf TypeOf ctrlPrvok Is uPanelKalendar = True Then
                             SaveRestorePanel(lLayoutAction, ctrlLay, CType(ctrlPrvok, uPanelKalendar))
                         ElseIf TypeOf ctrlPrvok Is uPanelResourceTree = True Then
                             SaveRestorePanel(lLayoutAction, ctrlLay, CType(ctrlPrvok, uPanelResourceTree))
+#End If
                         ElseIf TypeOf ctrlPrvok Is uPanelFreeTree = True Then
                             SaveRestorePanel(lLayoutAction, ctrlLay, CType(ctrlPrvok, uPanelFreeTree))
                         ElseIf TypeOf ctrlPrvok Is bXtraTabControl = True Then
@@ -676,6 +680,7 @@ Public Class LayFormulara
         End Sub
 
 
+#If BiPanely Then ' the pivot, calendar and resource-tree panels are not in the build yet (README)
         Public Sub SaveRestorePanel(lLayoutAction As LayoutAction, ctrlLay As Object, ByVal panPivot As uPanelPivot)
             Dim cCtrlGrid As bPivotGridControl
             For Each ctrl As Control In panPivot.Controls
@@ -800,6 +805,7 @@ Public Class LayFormulara
                 End If
             Next
         End Sub
+#End If
 
         ''' <summary>
         ''' Ulozi jedno nastavenie gridcontrolu

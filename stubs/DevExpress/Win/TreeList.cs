@@ -122,6 +122,8 @@ namespace DevExpress.XtraTreeList
     public delegate void CustomRowFilterEventHandler(object sender, CustomRowFilterEventArgs e);
     public class FilterNodeEventArgs : NodeEventArgs { public FilterNodeEventArgs(TreeListNode node) : base(node) { } public bool Handled { get; set; } }
     public delegate void FilterNodeEventHandler(object sender, FilterNodeEventArgs e);
+    public delegate void CalcNodeHeightEventHandler(object sender, CalcNodeHeightEventArgs e);
+    public delegate void CustomDrawNodeButtonEventHandler(object sender, CustomDrawNodeButtonEventArgs e);
     public class CalcNodeHeightEventArgs : NodeEventArgs { public CalcNodeHeightEventArgs(TreeListNode n, int h) : base(n) { NodeHeight = h; } public int NodeHeight { get; set; } }
     public class CustomDrawNodeButtonEventArgs : EventArgs { public TreeListNode Node { get; set; } public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public bool Expanded { get; set; } public bool Handled { get; set; } public void DefaultDraw() { } }
     public class CustomDrawNodeCellEventArgs : EventArgs { public TreeListNode Node { get; set; } public TreeListColumn Column { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public string CellText { get; set; } public object CellValue { get; set; } public bool Handled { get; set; } public void DefaultDraw() { } }
@@ -211,6 +213,8 @@ namespace DevExpress.XtraTreeList
         public event CustomRowFilterEventHandler CustomRowFilter;
         public event FilterNodeEventHandler FilterNode;
         public event CustomDrawNodeCellEventHandler CustomDrawNodeCell;
+        public event CalcNodeHeightEventHandler CalcNodeHeight;
+        public event CustomDrawNodeButtonEventHandler CustomDrawNodeButton;
         public event EventHandler<GetCustomNodeCellStyleEventArgs> NodeCellStyle;
         public event EventHandler<GetStateImageEventArgs> GetStateImage;
         public event PopupMenuShowingEventHandler PopupMenuShowing;
