@@ -16,6 +16,8 @@ Public Class Cfg
     Public Property TimeOut As Integer = 0
     ''' <summary>Address of the monitor web service (licences, update and error reports); empty keeps the built-in one.</summary>
     Public Property EswWebServiceUrl As String = String.Empty
+    ''' <summary>Address the heartbeat sends toward to learn this computer's own address; empty keeps the built-in one.</summary>
+    Public Property HeartBeatAdresaPreIP As String = String.Empty
 
     Public Sub Dispose() Implements IDisposable.Dispose
     End Sub

@@ -80,7 +80,7 @@ Public Class HeartBeat
         Dim uplMyIpAddress As String = "0.0.0.0"
         Try
             Using Socket As New System.Net.Sockets.Socket(System.Net.Sockets.AddressFamily.InterNetwork, System.Net.Sockets.SocketType.Dgram, System.Net.Sockets.ProtocolType.IP)
-                Socket.Connect("8.8.8.8", 65530)
+                Socket.Connect(If(String.IsNullOrEmpty(lAplikaciaData?.AplikaciaCfg?.HeartBeatAdresaPreIP), "8.8.8.8", lAplikaciaData.AplikaciaCfg.HeartBeatAdresaPreIP), 65530)
                 Dim endPoint As System.Net.IPEndPoint = CType(Socket.LocalEndPoint, System.Net.IPEndPoint)
                 uplMyIpAddress = endPoint.Address.ToString
             End Using

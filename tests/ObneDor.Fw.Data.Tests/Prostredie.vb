@@ -23,6 +23,7 @@ Public Class Prostredie
         Directory.CreateDirectory(Adresar)
         App = New AplikaciaData(eAplikaciaTyp.Data, New SpolocneAppData())
         App.AplikaciaCfg.EswWebServiceUrl = Monitor.Url
+        App.AplikaciaCfg.HeartBeatAdresaPreIP = "127.0.0.1"
         ' The year and period the user works in (chosen after login).
         App.ROT = New AppRokObdobieTyp With {.AppRok = New AppRok With {.Rok = Now.Year.ToString()}, .Obdobie = Now.Month, .Aplikacia = eAplikaciaTyp.Data}
         ' A SQLite environment keeps the database file's path in Databaza. Its own record lives in a unit of work of its own (DatoveProstredia.db).
