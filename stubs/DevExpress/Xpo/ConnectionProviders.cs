@@ -593,6 +593,27 @@ namespace DevExpress.Xpo.DB
             }
             return l.ToArray();
         }
+        /// <summary>The column type back from the type this provider declares it with (a Guid's char(36) reads back as text).</summary>
+        static DBColumnType ColumnTypeOfDeclared(string declared)
+        {
+            var d = (declared ?? "").ToLowerInvariant();
+            if (d == "datetime") return DBColumnType.DateTime;
+            if (d == "bit") return DBColumnType.Boolean;
+            if (d == "integer" || d == "int") return DBColumnType.Int32;
+            if (d == "bigint") return DBColumnType.Int64;
+            if (d == "smallint") return DBColumnType.Int16;
+            if (d == "tinyint") return DBColumnType.Byte;
+            if (d == "money" || d.StartsWith("decimal") || d.StartsWith("numeric")) return DBColumnType.Decimal;
+            if (d == "double precision" || d == "real" || d == "float") return DBColumnType.Double;
+            if (d == "blob" || d == "image") return DBColumnType.ByteArray;
+            if (d.Contains("char") || d == "text") return DBColumnType.String;
+            return DBColumnType.Unknown;
+        }
+        static int DeclaredSize(string declared)
+        {
+            var m = System.Text.RegularExpressions.Regex.Match(declared ?? "", @"char\((\d+)\)", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
+            return m.Success ? int.Parse(m.Groups[1].Value) : 0;
+        }
         public override DBTable[] GetStorageTables(params string[] tables)
         {
             var res = new List<DBTable>();
@@ -602,7 +623,7 @@ namespace DevExpress.Xpo.DB
                 using (var cmd = CreateCommand())
                 {
                     cmd.CommandText = "pragma table_info(" + FormatTable("", name) + ")";
-                    using (var r = cmd.ExecuteReader()) while (r.Read()) t.Columns.Add(new DBColumn(Convert.ToString(r["name"]), Convert.ToInt64(r["pk"]) > 0, Convert.ToString(r["type"]), 0, DBColumnType.Unknown));
+                    using (var r = cmd.ExecuteReader()) while (r.Read()) { var typ = Convert.ToString(r["type"]); t.Columns.Add(new DBColumn(Convert.ToString(r["name"]), Convert.ToInt64(r["pk"]) > 0, typ, DeclaredSize(typ), ColumnTypeOfDeclared(typ))); }
                 }
                 if (t.Columns.Count == 0) continue;
                 using (var cmd = CreateCommand())
