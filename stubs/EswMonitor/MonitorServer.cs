@@ -1,5 +1,5 @@
 // Stands in for the maker's EswMonitor SOAP web service (029 EswWebService.EswMonitor, called by
-// MonitorBackgroundWorker and the licence activation): an HttpListener on 127.0.0.1 (free port).
+// MonitorBackgroundWorker and the licence activation; also the older Monitor.Aplikacia service): an HttpListener on 127.0.0.1 (free port).
 // It keeps the update and error reports it is sent (ZapisAktualizaciu, ZapisChybu) and refuses every
 // licence or registration request with a SOAP fault: no licence is ever granted here.
 using System;
@@ -60,7 +60,7 @@ namespace EswMonitorStandIn
             if (h.Operacia == "ZapisAktualizaciu" || h.Operacia == "ZapisChybu")
             {
                 lock (hlasenia) hlasenia.Add(h);
-                answer = "<" + h.Operacia + "Response xmlns=\"" + Ns + "\" />";
+                answer = "<" + h.Operacia + "Response xmlns=\"" + op.Name.NamespaceName + "\" />"; // the namespace the call came in (EswMonitor or the older Monitor service)
                 Send(ctx, 200, answer);
             }
             else
