@@ -13,8 +13,6 @@ Public Class RawDataTesty
             Using raw As New RawDataHelper(p.App, "tUzivatelBase", oid.ToString())
                 ' As the raw editor does with "all rows" chosen.
                 raw.rozsahVsetky = 1
-                ' As the raw editor does with "all rows" chosen.
-                raw.rozsahVsetky = 1
                 raw.PripravDataTable()
                 Dim riadok = Assert.Single(raw.oDataTable.Rows.Cast(Of DataRow)())
                 Assert.Equal("raw", riadok("LoginMeno"))
