@@ -7,7 +7,7 @@ namespace System.ComponentModel
 {
     /// <summary>A display name read from a resource file next to the given type, else the default text.</summary>
     [AttributeUsage(AttributeTargets.All)]
-    public class DXDisplayNameAttribute : DisplayNameAttribute
+    public partial class DXDisplayNameAttribute : DisplayNameAttribute
     {
         readonly Type resourceFinder; readonly string resourceFile, resourceName, defaultName;
         /// <summary>Whether display names are looked up in the resources at all (else the default text is used).</summary>
@@ -61,7 +61,7 @@ namespace System.ComponentModel
 {
     /// <summary>A description read like DXDisplayName (resource, else the given text).</summary>
     [AttributeUsage(AttributeTargets.All)]
-    public class DXLocalizedDescriptionAttribute : DescriptionAttribute
+    public partial class DXLocalizedDescriptionAttribute : DescriptionAttribute
     {
         public DXLocalizedDescriptionAttribute(string description) : base(description) { }
         public DXLocalizedDescriptionAttribute(Type resourceFinder, string resourceFile, string resourceName, string defaultDescription) : base(defaultDescription) { }

@@ -10,14 +10,14 @@ using DevExpress.Xpo.Helpers;
 
 namespace DevExpress.Data.Filtering.Helpers
 {
-    public class EvaluatorProperty
+    public partial class EvaluatorProperty
     {
         public EvaluatorProperty(string propertyPath) { PropertyPath = propertyPath; PropertyPathTokenized = propertyPath.Split('.'); }
         public string PropertyPath { get; }
         public string[] PropertyPathTokenized { get; }
     }
 
-    public class EvaluatorContext
+    public partial class EvaluatorContext
     {
         public EvaluatorContext(EvaluatorContextDescriptor descriptor, object source) { Descriptor = descriptor; Source = source; }
         public EvaluatorContextDescriptor Descriptor { get; }
@@ -26,7 +26,7 @@ namespace DevExpress.Data.Filtering.Helpers
     }
 
     /// <summary>Says how the properties, nested objects and collections of an evaluated object are read.</summary>
-    public abstract class EvaluatorContextDescriptor
+    public abstract partial class EvaluatorContextDescriptor
     {
         public abstract object GetPropertyValue(object source, EvaluatorProperty propertyPath);
         public abstract EvaluatorContext GetNestedContext(object source, string propertyPath);
@@ -50,7 +50,7 @@ namespace DevExpress.Data.Filtering.Helpers
     }
 
     /// <summary>Reads properties through property descriptors (of the given collection, else of the object's type).</summary>
-    public class EvaluatorContextDescriptorDefault : EvaluatorContextDescriptor
+    public partial class EvaluatorContextDescriptorDefault : EvaluatorContextDescriptor
     {
         readonly PropertyDescriptorCollection properties;
         public EvaluatorContextDescriptorDefault(PropertyDescriptorCollection properties) { this.properties = properties; }
@@ -77,7 +77,7 @@ namespace DevExpress.Data.Filtering.Helpers
     }
 
     /// <summary>Evaluates one criteria expression on objects, reading their properties through the context.</summary>
-    public class ExpressionEvaluator
+    public partial class ExpressionEvaluator
     {
         readonly CriteriaOperator criteria;
         readonly ObjectEvaluator evaluator = new ObjectEvaluator(null);
@@ -96,9 +96,9 @@ namespace DevExpress.Data.Filtering.Helpers
     /// Walks a criteria tree; each Visit returns the node itself when no operand changed, else a new node
     /// with the changed operands. Subclasses override Visit to drop or replace nodes.
     /// </summary>
-    public abstract class ClientCriteriaLazyPatcherBase
+    public abstract partial class ClientCriteriaLazyPatcherBase
     {
-        public abstract class AggregatesCommonProcessingBase
+        public abstract partial class AggregatesCommonProcessingBase
         {
             public CriteriaOperator Process(CriteriaOperator op) => ReferenceEquals(op, null) ? null : Dispatch(op);
             CriteriaOperator Dispatch(CriteriaOperator op)

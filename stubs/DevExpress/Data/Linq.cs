@@ -11,7 +11,7 @@ using DevExpress.Data.Linq.Helpers;
 
 namespace DevExpress.Data.Linq
 {
-    public class GetQueryableEventArgs : EventArgs
+    public partial class GetQueryableEventArgs : EventArgs
     {
         public IQueryable QueryableSource { get; set; }
         public string KeyExpression { get; set; }
@@ -20,9 +20,9 @@ namespace DevExpress.Data.Linq
     }
 
     /// <summary>Turns criteria into LINQ filters (here: the filter is evaluated on the query's objects).</summary>
-    public class CriteriaToExpressionConverter { }
+    public partial class CriteriaToExpressionConverter { }
 
-    public class LinqServerModeSource : Component, IListSource
+    public partial class LinqServerModeSource : Component, IListSource
     {
         public string KeyExpression { get; set; }
         public IQueryable QueryableSource { get; set; }
@@ -34,7 +34,7 @@ namespace DevExpress.Data.Linq
         public void Reload() { }
     }
 
-    public class LinqInstantFeedbackSource : Component, IListSource
+    public partial class LinqInstantFeedbackSource : Component, IListSource
     {
         public event EventHandler<GetQueryableEventArgs> GetQueryable;
         public event EventHandler<GetQueryableEventArgs> DismissQueryable;
@@ -62,12 +62,12 @@ namespace DevExpress.Data.Linq
 namespace DevExpress.Data.Linq.Helpers
 {
     /// <summary>The rows of a LINQ query as a list.</summary>
-    public class LinqServerModeFrontEnd : ArrayList
+    public partial class LinqServerModeFrontEnd : ArrayList
     {
         public LinqServerModeFrontEnd(IQueryable query) { if (query != null) foreach (var o in query) Add(o); }
     }
 
-    public static class CriteriaToQueryableExtender
+    public static partial class CriteriaToQueryableExtender
     {
         /// <summary>Keeps the rows of the query that fit the criteria (evaluated on each row).</summary>
         public static IQueryable AppendWhere(this IQueryable query, CriteriaToExpressionConverter converter, CriteriaOperator criteria)
@@ -83,12 +83,12 @@ namespace DevExpress.Data.Linq.Helpers
 
 namespace DevExpress.Data.PLinq
 {
-    public class GetEnumerableEventArgs : EventArgs
+    public partial class GetEnumerableEventArgs : EventArgs
     {
         public IEnumerable Source { get; set; }
         public object Tag { get; set; }
     }
-    public class PLinqInstantFeedbackSource : Component, IListSource
+    public partial class PLinqInstantFeedbackSource : Component, IListSource
     {
         public event EventHandler<GetEnumerableEventArgs> GetEnumerable;
         public event EventHandler<GetEnumerableEventArgs> DismissEnumerable;

@@ -28,18 +28,18 @@ namespace DevExpress.XtraBars
     public enum BarMenuMerge { Add, MergeItems, Replace, Remove }
     public enum MdiMode { Default, Tabbed }
 
-    public class ItemClickEventArgs : EventArgs
+    public partial class ItemClickEventArgs : EventArgs
     {
         public ItemClickEventArgs(BarItem item, BarItemLink link) { Item = item; Link = link; }
         public BarItem Item { get; }
         public BarItemLink Link { get; }
     }
     public delegate void ItemClickEventHandler(object sender, ItemClickEventArgs e);
-    public class LinkEventArgs : EventArgs { public LinkEventArgs(BarItemLink link) { Link = link; } public BarItemLink Link { get; } }
+    public partial class LinkEventArgs : EventArgs { public LinkEventArgs(BarItemLink link) { Link = link; } public BarItemLink Link { get; } }
     public delegate void LinkEventHandler(object sender, LinkEventArgs e);
-    public class HighlightedLinkChangedEventArgs : EventArgs { public HighlightedLinkChangedEventArgs(BarItemLink link, BarItemLink prevLink) { Link = link; PrevLink = prevLink; } public BarItemLink Link { get; } public BarItemLink PrevLink { get; } }
+    public partial class HighlightedLinkChangedEventArgs : EventArgs { public HighlightedLinkChangedEventArgs(BarItemLink link, BarItemLink prevLink) { Link = link; PrevLink = prevLink; } public BarItemLink Link { get; } public BarItemLink PrevLink { get; } }
     public delegate void HighlightedLinkChangedEventHandler(object sender, HighlightedLinkChangedEventArgs e);
-    public class BarShortcut
+    public partial class BarShortcut
     {
         public static readonly BarShortcut Empty = new BarShortcut(Keys.None);
         public BarShortcut() { }
@@ -51,7 +51,7 @@ namespace DevExpress.XtraBars
         public bool IsExist => Key != Keys.None;
         public override string ToString() => Key == Keys.None ? "" : new KeysConverter().ConvertToString(Key);
     }
-    public class BarItemImageOptions
+    public partial class BarItemImageOptions
     {
         public Image Image { get; set; }
         public Image LargeImage { get; set; }
@@ -66,7 +66,7 @@ namespace DevExpress.XtraBars
         public DefaultBoolean AllowStubGlyph { get; set; }
         public Image ImageUri2 { get; set; }
     }
-    public class BarItemAppearances : BaseAppearanceCollection
+    public partial class BarItemAppearances : BaseAppearanceCollection
     {
         public AppearanceObject Normal => Get("Normal");
         public AppearanceObject Hovered => Get("Hovered");
@@ -74,7 +74,7 @@ namespace DevExpress.XtraBars
         public AppearanceObject Disabled => Get("Disabled");
     }
     /// <summary>A command of a bar or menu.</summary>
-    public class BarItem : Component
+    public partial class BarItem : Component
     {
         internal readonly List<ToolStripItem> shownAs = new List<ToolStripItem>();
         string caption = ""; bool enabled = true; BarItemVisibility visibility;
@@ -164,8 +164,8 @@ namespace DevExpress.XtraBars
         internal void Attach(ToolStripItem t) { t.Tag = this; shownAs.Add(t); t.Disposed += (s, e) => shownAs.Remove(t); UpdateShown(t); }
         public override string ToString() => Caption;
     }
-    public class BarManagerCategory { public BarManagerCategory() { } public BarManagerCategory(string name) { Name = name; } public BarManagerCategory(string name, Guid guid) { Name = name; Guid = guid; } public string Name { get; set; } public Guid Guid { get; set; } }
-    public class BarBaseButtonItem : BarItem
+    public partial class BarManagerCategory { public BarManagerCategory() { } public BarManagerCategory(string name) { Name = name; } public BarManagerCategory(string name, Guid guid) { Name = name; Guid = guid; } public string Name { get; set; } public Guid Guid { get; set; } }
+    public partial class BarBaseButtonItem : BarItem
     {
         bool down;
         public bool Down { get => down; set { if (down == value) return; down = value; Refresh(); DownChanged?.Invoke(this, new ItemClickEventArgs(this, Link)); } }
@@ -179,7 +179,7 @@ namespace DevExpress.XtraBars
             if (t is ToolStripMenuItem m) m.Checked = Down; else if (t is ToolStripButton b) b.Checked = Down;
         }
     }
-    public class BarButtonItem : BarBaseButtonItem
+    public partial class BarButtonItem : BarBaseButtonItem
     {
         public BarButtonItem() { }
         public BarButtonItem(BarManager manager, string caption) : base() { Caption = caption; manager?.Items.Add(this); }
@@ -198,8 +198,8 @@ namespace DevExpress.XtraBars
             if (ActAsDropDown && DropDownControl is PopupMenu pm) pm.ShowPopup(Control.MousePosition);
         }
     }
-    public class BarLargeButtonItem : BarButtonItem { public int CaptionAlignment2 { get; set; } }
-    public class BarCheckItem : BarBaseButtonItem
+    public partial class BarLargeButtonItem : BarButtonItem { public int CaptionAlignment2 { get; set; } }
+    public partial class BarCheckItem : BarBaseButtonItem
     {
         public BarCheckItem() { ButtonStyle = BarButtonStyle.Check; }
         public BarCheckItem(BarManager manager, bool check) : this() { Checked = check; manager?.Items.Add(this); }
@@ -215,8 +215,8 @@ namespace DevExpress.XtraBars
         }
     }
     public enum CheckStyles2 { }
-    public class BarToggleSwitchItem : BarCheckItem { }
-    public class BarStaticItem : BarItem
+    public partial class BarToggleSwitchItem : BarCheckItem { }
+    public partial class BarStaticItem : BarItem
     {
         public BarStaticItem() { }
         public BarStaticItem(BarManager manager, string caption) { Caption = caption; manager?.Items.Add(this); }
@@ -234,7 +234,7 @@ namespace DevExpress.XtraBars
             return t;
         }
     }
-    public class BarHeaderItem : BarItem
+    public partial class BarHeaderItem : BarItem
     {
         public MultiColumn2 MultiColumn { get; set; }
         public object OptionsMultiColumn { get; set; }
@@ -242,7 +242,7 @@ namespace DevExpress.XtraBars
     }
     public enum MultiColumn2 { Default, True, False }
     /// <summary>An item that holds a list of links (a sub menu).</summary>
-    public class BarCustomContainerItem : BarItem
+    public partial class BarCustomContainerItem : BarItem
     {
         public BarCustomContainerItem() { ItemLinks = new BarItemLinkCollection(this); }
         public BarItemLinkCollection ItemLinks { get; }
@@ -286,9 +286,9 @@ namespace DevExpress.XtraBars
         }
         public override string ToString() => Caption;
     }
-    public class BarMenuAppearance : BaseAppearanceCollection { public AppearanceObject Menu => Get("Menu"); public AppearanceObject HeaderItemAppearance => Get("HeaderItemAppearance"); public AppearanceObject AppearanceMenu2 => Get("AppearanceMenu"); public BarItemAppearances AppearanceMenu { get; } = new BarItemAppearances(); }
+    public partial class BarMenuAppearance : BaseAppearanceCollection { public AppearanceObject Menu => Get("Menu"); public AppearanceObject HeaderItemAppearance => Get("HeaderItemAppearance"); public AppearanceObject AppearanceMenu2 => Get("AppearanceMenu"); public BarItemAppearances AppearanceMenu { get; } = new BarItemAppearances(); }
     public enum MenuDrawMode { Default, SmallImagesText, LargeImagesText, LargeImagesTextDescription }
-    public class BarSubItem : BarCustomContainerItem
+    public partial class BarSubItem : BarCustomContainerItem
     {
         public BarSubItem() { }
         public BarSubItem(BarManager manager, string caption) { Caption = caption; manager?.Items.Add(this); }
@@ -297,13 +297,13 @@ namespace DevExpress.XtraBars
         public DefaultBoolean AllowDrawArrow { get; set; }
         public event EventHandler Popup2;
     }
-    public class BarLinkContainerItem : BarCustomContainerItem
+    public partial class BarLinkContainerItem : BarCustomContainerItem
     {
         internal override ToolStripItem CreateShown(BarItemLink link, bool inMenu) => base.CreateShown(link, inMenu);
     }
-    public class BarLinkContainerExItem : BarLinkContainerItem { }
-    public class BarButtonGroup : BarLinkContainerItem { }
-    public class BarListItem : BarItem
+    public partial class BarLinkContainerExItem : BarLinkContainerItem { }
+    public partial class BarButtonGroup : BarLinkContainerItem { }
+    public partial class BarListItem : BarItem
     {
         public List<object> Strings { get; } = new List<object>();
         public int ItemIndex { get; set; } = -1;
@@ -311,10 +311,10 @@ namespace DevExpress.XtraBars
         public event ListItemClickEventHandler ListItemClick;
         internal void RaiseListItemClick(int i) { ItemIndex = i; ListItemClick?.Invoke(this, new ListItemClickEventArgs(i)); }
     }
-    public class ListItemClickEventArgs : EventArgs { public ListItemClickEventArgs(int index) { Index = index; } public int Index { get; } }
+    public partial class ListItemClickEventArgs : EventArgs { public ListItemClickEventArgs(int index) { Index = index; } public int Index { get; } }
     public delegate void ListItemClickEventHandler(object sender, ListItemClickEventArgs e);
     /// <summary>Lists the MDI form's child windows; choosing one activates it.</summary>
-    public class BarMdiChildrenListItem : BarCustomContainerItem
+    public partial class BarMdiChildrenListItem : BarCustomContainerItem
     {
         public bool ShowNumbers { get; set; } = true;
         public bool ShowCheckBox2 { get; set; }
@@ -333,16 +333,16 @@ namespace DevExpress.XtraBars
             }
         }
     }
-    public class BarToolbarsListItem : BarCustomContainerItem { public bool ShowCustomizationItem { get; set; } = true; public bool ShowToolbars { get; set; } = true; public bool ShowDockPanels { get; set; } = true; }
-    public class BarDockingMenuItem : BarCustomContainerItem { }
-    public class BarWorkspaceMenuItem : BarCustomContainerItem { public object WorkspaceManager { get; set; } }
-    public class SkinBarSubItem : BarSubItem { }
-    public class SkinDropDownButtonItem : BarButtonItem { }
-    public class SkinPaletteDropDownButtonItem : BarButtonItem { }
-    public class SkinPaletteRibbonGalleryBarItem : BarItem { }
-    public class BarLinkContainerItemEx : BarLinkContainerItem { }
+    public partial class BarToolbarsListItem : BarCustomContainerItem { public bool ShowCustomizationItem { get; set; } = true; public bool ShowToolbars { get; set; } = true; public bool ShowDockPanels { get; set; } = true; }
+    public partial class BarDockingMenuItem : BarCustomContainerItem { }
+    public partial class BarWorkspaceMenuItem : BarCustomContainerItem { public object WorkspaceManager { get; set; } }
+    public partial class SkinBarSubItem : BarSubItem { }
+    public partial class SkinDropDownButtonItem : BarButtonItem { }
+    public partial class SkinPaletteDropDownButtonItem : BarButtonItem { }
+    public partial class SkinPaletteRibbonGalleryBarItem : BarItem { }
+    public partial class BarLinkContainerItemEx : BarLinkContainerItem { }
     /// <summary>An item that hosts an editor (from its repository item) in a bar.</summary>
-    public class BarEditItem : BarItem
+    public partial class BarEditItem : BarItem
     {
         object editValue;
         public BarEditItem() { }
@@ -380,8 +380,8 @@ namespace DevExpress.XtraBars
         }
         protected override void UpdateShown(ToolStripItem t) { t.Enabled = Enabled; t.Visible = Visibility != BarItemVisibility.Never; }
     }
-    public class BarEditItemLink : BarItemLink { public BarEditItemLink(BarItem i, BarItemLinkCollection c) : base(i, c) { } }
-    public class LinkPersistInfo
+    public partial class BarEditItemLink : BarItemLink { public BarEditItemLink(BarItem i, BarItemLinkCollection c) : base(i, c) { } }
+    public partial class LinkPersistInfo
     {
         public LinkPersistInfo() { }
         public LinkPersistInfo(BarItem item) { Item = item; }
@@ -405,13 +405,13 @@ namespace DevExpress.XtraBars
         public BarItemPaintStyle UserPaintStyle { get; set; }
         public string KeyTip { get; set; }
     }
-    public class LinksInfo : List<LinkPersistInfo>
+    public partial class LinksInfo : List<LinkPersistInfo>
     {
         internal BarItemLinkCollection Owner;
         public new void AddRange(IEnumerable<LinkPersistInfo> infos) { foreach (var i in infos) Add(i); }
         public new void Add(LinkPersistInfo i) { base.Add(i); if (i.Item != null) Owner?.AddFromInfo(i); }
     }
-    public class BarItemLink
+    public partial class BarItemLink
     {
         public BarItemLink(BarItem item, BarItemLinkCollection owner) { Item = item; Links = owner; }
         public BarItem Item { get; }
@@ -446,10 +446,10 @@ namespace DevExpress.XtraBars
         public int VisibleIndex => Links?.IndexOf(this) ?? -1;
         public string DisplayCaption => Caption;
     }
-    public class BarButtonItemLink : BarItemLink { public BarButtonItemLink(BarItem i, BarItemLinkCollection c) : base(i, c) { } }
-    public class BarSubItemLink : BarItemLink { public BarSubItemLink(BarItem i, BarItemLinkCollection c) : base(i, c) { } public void OpenMenu() { } }
+    public partial class BarButtonItemLink : BarItemLink { public BarButtonItemLink(BarItem i, BarItemLinkCollection c) : base(i, c) { } }
+    public partial class BarSubItemLink : BarItemLink { public BarSubItemLink(BarItem i, BarItemLinkCollection c) : base(i, c) { } public void OpenMenu() { } }
     /// <summary>The links of a bar, sub item or popup menu.</summary>
-    public class BarItemLinkCollection : IEnumerable<BarItemLink>, IEnumerable
+    public partial class BarItemLinkCollection : IEnumerable<BarItemLink>, IEnumerable
     {
         readonly List<BarItemLink> links = new List<BarItemLink>();
         internal readonly LinksInfo persist = new LinksInfo();
@@ -485,8 +485,8 @@ namespace DevExpress.XtraBars
         public IEnumerator<BarItemLink> GetEnumerator() => links.ToList().GetEnumerator();
         IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }
-    public class BarItemLinkReadOnlyCollection : List<BarItemLink> { public BarItemLinkReadOnlyCollection(BarItem owner) { } }
-    public class BarOptions
+    public partial class BarItemLinkReadOnlyCollection : List<BarItemLink> { public BarItemLinkReadOnlyCollection(BarItem owner) { } }
+    public partial class BarOptions
     {
         public bool UseWholeRow { get; set; }
         public bool DrawDragBorder { get; set; } = true;
@@ -507,7 +507,7 @@ namespace DevExpress.XtraBars
         public bool DockedBarsMinWidth2 { get; set; }
     }
     /// <summary>A bar: shown as a MenuStrip, StatusStrip or ToolStrip in its dock control.</summary>
-    public class Bar
+    public partial class Bar
     {
         public Bar() { ItemLinks = new BarItemLinkCollection(this); }
         public Bar(BarManager manager) : this() { Manager = manager; manager?.Bars.Add(this); }
@@ -572,8 +572,8 @@ namespace DevExpress.XtraBars
         internal void Rebuild() { if (strip != null && !strip.IsDisposed) Fill(); }
         public override string ToString() => BarName;
     }
-    public class BarAppearance2 : BaseAppearanceCollection { public AppearanceObject Bar => Get("Bar"); }
-    public class Bars : List<Bar>
+    public partial class BarAppearance2 : BaseAppearanceCollection { public AppearanceObject Bar => Get("Bar"); }
+    public partial class Bars : List<Bar>
     {
         readonly BarManager manager;
         public Bars(BarManager m) { manager = m; }
@@ -581,7 +581,7 @@ namespace DevExpress.XtraBars
         public void AddRange(Bar[] bars) { foreach (var b in bars) Add(b); }
         public Bar this[string name] => this.FirstOrDefault(b => b.BarName == name);
     }
-    public class BarItems : List<BarItem>
+    public partial class BarItems : List<BarItem>
     {
         readonly BarManager manager;
         public BarItems(BarManager m) { manager = m; }
@@ -591,16 +591,16 @@ namespace DevExpress.XtraBars
         public BarItem FindById(int id) => this.FirstOrDefault(i => i.Id == id);
     }
     /// <summary>The area at a form edge where bars dock: a Panel holding their strips.</summary>
-    public class BarDockControl : Panel
+    public partial class BarDockControl : Panel
     {
         public BarDockControl() { AutoSize = true; AutoSizeMode = AutoSizeMode.GrowAndShrink; }
         public BarManager Manager { get; set; }
         public BarDockStyle DockStyle2 { get; set; }
     }
-    public class StandaloneBarDockControl : BarDockControl { public bool AutoSize2 { get; set; } public bool IsVertical { get; set; } }
-    public class BarDockControls : List<BarDockControl> { public new void Add(BarDockControl c) { if (!Contains(c)) base.Add(c); } public void AddRange(BarDockControl[] c) { foreach (var x in c) Add(x); } }
-    public class BarManagerProperties { public bool AllowLinkLighting { get; set; } = true; public AnimationType MenuAnimationType { get; set; } public bool SubmenuHasShadow { get; set; } = true; public bool ScaleIcons { get; set; } = true; public bool LargeIcons { get; set; } public bool AllowDisabledItemsHighlighting { get; set; } }
-    public class BarAndDockingController : Component
+    public partial class StandaloneBarDockControl : BarDockControl { public bool AutoSize2 { get; set; } public bool IsVertical { get; set; } }
+    public partial class BarDockControls : List<BarDockControl> { public new void Add(BarDockControl c) { if (!Contains(c)) base.Add(c); } public void AddRange(BarDockControl[] c) { foreach (var x in c) Add(x); } }
+    public partial class BarManagerProperties { public bool AllowLinkLighting { get; set; } = true; public AnimationType MenuAnimationType { get; set; } public bool SubmenuHasShadow { get; set; } = true; public bool ScaleIcons { get; set; } = true; public bool LargeIcons { get; set; } public bool AllowDisabledItemsHighlighting { get; set; } }
+    public partial class BarAndDockingController : Component
     {
         public static BarAndDockingController Default { get; } = new BarAndDockingController();
         public BarAndDockingController() { }
@@ -611,7 +611,7 @@ namespace DevExpress.XtraBars
         public object PropertiesDocking { get; set; }
     }
     /// <summary>The bar manager of a form.</summary>
-    public class BarManager : Component, ISupportInitialize
+    public partial class BarManager : Component, ISupportInitialize
     {
         protected virtual bool ProcessCommandKey(Keys key) => false;
         public BarManager() { Bars = new Bars(this); Items = new BarItems(this); }
@@ -722,9 +722,9 @@ namespace DevExpress.XtraBars
         void Rebuild() { foreach (var b in Bars) b.Rebuild(); }
     }
     public enum BarMdiMenuMergeStyle { Always, WhenChildActivated, OnlyWhenChildMaximized, Never }
-    public class BarManagerCategoryCollection : List<BarManagerCategory> { public BarManagerCategory this[string name] => this.FirstOrDefault(c => c.Name == name); public void AddRange(BarManagerCategory[] c) => base.AddRange(c); }
+    public partial class BarManagerCategoryCollection : List<BarManagerCategory> { public BarManagerCategory this[string name] => this.FirstOrDefault(c => c.Name == name); public void AddRange(BarManagerCategory[] c) => base.AddRange(c); }
     /// <summary>A popup menu of bar item links, shown as a ContextMenuStrip.</summary>
-    public class PopupMenu : Component, XtraEditors.IDXDropDownControl
+    public partial class PopupMenu : Component, XtraEditors.IDXDropDownControl
     {
         public PopupMenu() { ItemLinks = new BarItemLinkCollection(this); }
         public PopupMenu(IContainer container) : this() { container?.Add(this); }
@@ -772,6 +772,6 @@ namespace DevExpress.XtraBars
         public void BeginInit() { }
         public void EndInit() { }
     }
-    public class ToolbarForm { }
-    public class TabFormControl : Control { }
+    public partial class ToolbarForm { }
+    public partial class TabFormControl : Control { }
 }

@@ -30,7 +30,7 @@ namespace DevExpress.XtraEditors.Controls
     public enum HotTrackSelectMode { SelectItemOnHotTrack, SelectItemOnHotTrackEx, SelectItemOnClick }
     public enum ButtonStates { None, Hottrack, Pressed, Disabled }
 
-    public class EditorButtonImageOptions
+    public partial class EditorButtonImageOptions
     {
         public Image Image { get; set; }
         public object SvgImage { get; set; }
@@ -41,7 +41,7 @@ namespace DevExpress.XtraEditors.Controls
         public bool AllowGlyphSkinning { get; set; }
     }
     /// <summary>A button of a button editor: a Windows Forms Button inside the editor raises the editor's ButtonClick.</summary>
-    public class EditorButton
+    public partial class EditorButton
     {
         public EditorButton() { }
         public EditorButton(ButtonPredefines kind) { Kind = kind; }
@@ -103,7 +103,7 @@ namespace DevExpress.XtraEditors.Controls
             }
         }
     }
-    public class EditorButtonCollection : CollectionBase, IEnumerable<EditorButton>
+    public partial class EditorButtonCollection : CollectionBase, IEnumerable<EditorButton>
     {
         public EditorButtonCollection() { }
         public EditorButtonCollection(object owner) { Owner = owner; }
@@ -126,13 +126,13 @@ namespace DevExpress.XtraEditors.Controls
         protected override void OnRemoveComplete(int index, object value) => CollectionChanged?.Invoke(this, new CollectionChangeEventArgs(CollectionChangeAction.Remove, value));
         public new IEnumerator<EditorButton> GetEnumerator() { foreach (EditorButton b in List) yield return b; }
     }
-    public class ButtonPressedEventArgs : EventArgs
+    public partial class ButtonPressedEventArgs : EventArgs
     {
         public ButtonPressedEventArgs(EditorButton button) { Button = button; }
         public EditorButton Button { get; }
     }
     public delegate void ButtonPressedEventHandler(object sender, ButtonPressedEventArgs e);
-    public class ChangingEventArgs : CancelEventArgs
+    public partial class ChangingEventArgs : CancelEventArgs
     {
         public ChangingEventArgs(object oldValue, object newValue) { OldValue = oldValue; NewValue = newValue; }
         public ChangingEventArgs(object oldValue, object newValue, bool cancel) : base(cancel) { OldValue = oldValue; NewValue = newValue; }
@@ -140,21 +140,21 @@ namespace DevExpress.XtraEditors.Controls
         public object NewValue { get; set; }
     }
     public delegate void ChangingEventHandler(object sender, ChangingEventArgs e);
-    public class ConvertEditValueEventArgs : EventArgs
+    public partial class ConvertEditValueEventArgs : EventArgs
     {
         public ConvertEditValueEventArgs(object value) { Value = value; }
         public object Value { get; set; }
         public bool Handled { get; set; }
     }
     public delegate void ConvertEditValueEventHandler(object sender, ConvertEditValueEventArgs e);
-    public class CustomDisplayTextEventArgs : EventArgs
+    public partial class CustomDisplayTextEventArgs : EventArgs
     {
         public CustomDisplayTextEventArgs(object value, string displayText) { Value = value; DisplayText = displayText; }
         public object Value { get; }
         public string DisplayText { get; set; }
     }
     public delegate void CustomDisplayTextEventHandler(object sender, CustomDisplayTextEventArgs e);
-    public class CloseUpEventArgs : EventArgs
+    public partial class CloseUpEventArgs : EventArgs
     {
         public CloseUpEventArgs(object value) : this(value, true) { }
         public CloseUpEventArgs(object value, bool acceptValue) { Value = value; AcceptValue = acceptValue; }
@@ -164,20 +164,20 @@ namespace DevExpress.XtraEditors.Controls
         public PopupCloseMode CloseMode { get; }
     }
     public delegate void CloseUpEventHandler(object sender, CloseUpEventArgs e);
-    public class ClosedEventArgs : EventArgs
+    public partial class ClosedEventArgs : EventArgs
     {
         public ClosedEventArgs(PopupCloseMode mode) { CloseMode = mode; }
         public PopupCloseMode CloseMode { get; }
     }
     public delegate void ClosedEventHandler(object sender, ClosedEventArgs e);
-    public class ProcessNewValueEventArgs : EventArgs
+    public partial class ProcessNewValueEventArgs : EventArgs
     {
         public ProcessNewValueEventArgs(object displayValue) { DisplayValue = displayValue; }
         public object DisplayValue { get; set; }
         public bool Handled { get; set; }
     }
     public delegate void ProcessNewValueEventHandler(object sender, ProcessNewValueEventArgs e);
-    public class AddingMRUItemEventArgs : CancelEventArgs
+    public partial class AddingMRUItemEventArgs : CancelEventArgs
     {
         public AddingMRUItemEventArgs(object item) { Item = item; }
         public object Item { get; set; }
@@ -185,23 +185,23 @@ namespace DevExpress.XtraEditors.Controls
     }
     public enum AddingItemReason { Added, Validating, ButtonClick }
     public delegate void AddingMRUItemEventHandler(object sender, AddingMRUItemEventArgs e);
-    public class OpenLinkEventArgs : EventArgs
+    public partial class OpenLinkEventArgs : EventArgs
     {
         public OpenLinkEventArgs(object editValue) { EditValue = editValue; }
         public object EditValue { get; set; }
         public bool Handled { get; set; }
     }
     public delegate void OpenLinkEventHandler(object sender, OpenLinkEventArgs e);
-    public class QueryCheckStateByValueEventArgs : EventArgs { public object Value { get; set; } public CheckState CheckState { get; set; } public bool Handled { get; set; } }
+    public partial class QueryCheckStateByValueEventArgs : EventArgs { public object Value { get; set; } public CheckState CheckState { get; set; } public bool Handled { get; set; } }
     public delegate void QueryCheckStateByValueEventHandler(object sender, QueryCheckStateByValueEventArgs e);
-    public class ItemCheckEventArgs : EventArgs
+    public partial class ItemCheckEventArgs : EventArgs
     {
         public ItemCheckEventArgs(int index, CheckState state) { Index = index; State = state; }
         public int Index { get; }
         public CheckState State { get; }
     }
     public delegate void ItemCheckEventHandler(object sender, ItemCheckEventArgs e);
-    public class ItemCheckingEventArgs : CancelEventArgs
+    public partial class ItemCheckingEventArgs : CancelEventArgs
     {
         public ItemCheckingEventArgs(int index, CheckState newValue, CheckState oldValue) { Index = index; NewValue = newValue; OldValue = oldValue; }
         public int Index { get; }
@@ -209,9 +209,9 @@ namespace DevExpress.XtraEditors.Controls
         public CheckState OldValue { get; }
     }
     public delegate void ItemCheckingEventHandler(object sender, ItemCheckingEventArgs e);
-    public class CheckedListBoxItemEventArgs : EventArgs { public CheckedListBoxItem Item { get; set; } }
+    public partial class CheckedListBoxItemEventArgs : EventArgs { public CheckedListBoxItem Item { get; set; } }
 
-    public class LookUpColumnInfo
+    public partial class LookUpColumnInfo
     {
         public LookUpColumnInfo() { }
         public LookUpColumnInfo(string fieldName) { FieldName = fieldName; }
@@ -233,13 +233,13 @@ namespace DevExpress.XtraEditors.Controls
         public HorzAlignment Alignment { get; set; }
         public Data.ColumnSortOrder SortOrder { get; set; }
     }
-    public class LookUpColumnInfoCollection : List<LookUpColumnInfo>
+    public partial class LookUpColumnInfoCollection : List<LookUpColumnInfo>
     {
         public LookUpColumnInfo this[string fieldName] => this.FirstOrDefault(c => c.FieldName == fieldName);
         public void AddRange(LookUpColumnInfo[] cols) => base.AddRange(cols);
         public int VisibleCount => this.Count(c => c.Visible);
     }
-    public class RadioGroupItem
+    public partial class RadioGroupItem
     {
         public RadioGroupItem() { }
         public RadioGroupItem(object value, string description) { Value = value; Description = description; }
@@ -252,7 +252,7 @@ namespace DevExpress.XtraEditors.Controls
         public object Tag { get; set; }
         public override string ToString() => Description;
     }
-    public class RadioGroupItemCollection : CollectionBase, IEnumerable<RadioGroupItem>
+    public partial class RadioGroupItemCollection : CollectionBase, IEnumerable<RadioGroupItem>
     {
         public event CollectionChangeEventHandler CollectionChanged;
         public RadioGroupItem this[int i] => (RadioGroupItem)List[i];
@@ -264,7 +264,7 @@ namespace DevExpress.XtraEditors.Controls
         protected override void OnClearComplete() => CollectionChanged?.Invoke(this, new CollectionChangeEventArgs(CollectionChangeAction.Refresh, null));
         public new IEnumerator<RadioGroupItem> GetEnumerator() { foreach (RadioGroupItem i in List) yield return i; }
     }
-    public class ListBoxItem
+    public partial class ListBoxItem
     {
         public ListBoxItem() { }
         public ListBoxItem(object value) { Value = value; }
@@ -274,7 +274,7 @@ namespace DevExpress.XtraEditors.Controls
         public string Description { get; set; }
         public override string ToString() => Description ?? Convert.ToString(Value);
     }
-    public class CheckedListBoxItem : ListBoxItem
+    public partial class CheckedListBoxItem : ListBoxItem
     {
         public CheckedListBoxItem() { }
         public CheckedListBoxItem(object value) : base(value) { }
@@ -287,7 +287,7 @@ namespace DevExpress.XtraEditors.Controls
         public CheckState CheckState { get; set; }
         public bool Enabled { get; set; } = true;
     }
-    public class ListBoxItemCollection : CollectionBase, IEnumerable<object>
+    public partial class ListBoxItemCollection : CollectionBase, IEnumerable<object>
     {
         public event CollectionChangeEventHandler CollectionChanged;
         public object this[int i] { get => List[i]; set => List[i] = value; }
@@ -303,7 +303,7 @@ namespace DevExpress.XtraEditors.Controls
         protected override void OnClearComplete() => Changed();
         public new IEnumerator<object> GetEnumerator() { foreach (var i in List) yield return i; }
     }
-    public class CheckedListBoxItemCollection : ListBoxItemCollection, IEnumerable<CheckedListBoxItem>
+    public partial class CheckedListBoxItemCollection : ListBoxItemCollection, IEnumerable<CheckedListBoxItem>
     {
         public new CheckedListBoxItem this[int i] { get => (CheckedListBoxItem)List[i]; set => List[i] = value; }
         public CheckedListBoxItem this[object value] => this.Cast<CheckedListBoxItem>().FirstOrDefault(x => Repository.LookUpData.Same(x.Value, value));
@@ -319,5 +319,5 @@ namespace DevExpress.XtraEditors.Controls
         public void AddEnum<T>() => AddEnum(typeof(T));
         public new IEnumerator<CheckedListBoxItem> GetEnumerator() { foreach (CheckedListBoxItem i in List) yield return i; }
     }
-    public class ImageListBoxItem : ListBoxItem { public int ImageIndex { get; set; } = -1; }
+    public partial class ImageListBoxItem : ListBoxItem { public int ImageIndex { get; set; } = -1; }
 }

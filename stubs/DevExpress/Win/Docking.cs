@@ -14,11 +14,11 @@ namespace DevExpress.XtraBars.Docking
 {
     public enum DockVisibility { Visible, Hidden, AutoHide }
     public enum DockingStyle { Float, Top, Bottom, Left, Right, Fill }
-    public class DockPanelOptions { public bool ShowCloseButton { get; set; } = true; public bool ShowMaximizeButton { get; set; } = true; public bool ShowAutoHideButton { get; set; } = true; public bool FloatOnDblClick { get; set; } = true; public bool AllowDockFill { get; set; } = true; public bool AllowDockAsTabbedDocument { get; set; } public bool AllowFloating { get; set; } = true; public bool ResizeDirection2 { get; set; } public bool AllowDockBottom { get; set; } = true; public bool AllowDockTop { get; set; } = true; public bool AllowDockLeft { get; set; } = true; public bool AllowDockRight { get; set; } = true; }
-    public class ControlContainer : Panel { }
-    public class AutoHideContainer : Panel { }
+    public partial class DockPanelOptions { public bool ShowCloseButton { get; set; } = true; public bool ShowMaximizeButton { get; set; } = true; public bool ShowAutoHideButton { get; set; } = true; public bool FloatOnDblClick { get; set; } = true; public bool AllowDockFill { get; set; } = true; public bool AllowDockAsTabbedDocument { get; set; } public bool AllowFloating { get; set; } = true; public bool ResizeDirection2 { get; set; } public bool AllowDockBottom { get; set; } = true; public bool AllowDockTop { get; set; } = true; public bool AllowDockLeft { get; set; } = true; public bool AllowDockRight { get; set; } = true; }
+    public partial class ControlContainer : Panel { }
+    public partial class AutoHideContainer : Panel { }
     /// <summary>A dock panel: a Panel docked at the form edge, with its caption on top.</summary>
-    public class DockPanel : Panel
+    public partial class DockPanel : Panel
     {
         public DockPanel() { }
         DockVisibility visibility;
@@ -54,8 +54,8 @@ namespace DevExpress.XtraBars.Docking
         public void MakeFloat() { }
         public bool IsTab => false;
     }
-    public class DockPanelCollection : List<DockPanel> { public void AddRange(DockPanel[] p) => base.AddRange(p); public DockPanel this[string name] => this.FirstOrDefault(d => d.Name == name); }
-    public class DockManager : Component, ISupportInitialize
+    public partial class DockPanelCollection : List<DockPanel> { public void AddRange(DockPanel[] p) => base.AddRange(p); public DockPanel this[string name] => this.FirstOrDefault(d => d.Name == name); }
+    public partial class DockManager : Component, ISupportInitialize
     {
         public DockManager() { }
         public DockManager(IContainer c) { c?.Add(this); }
@@ -87,14 +87,14 @@ namespace DevExpress.XtraBars.Docking
         public void SaveLayoutToRegistry(string p) { }
         public void RestoreLayoutFromRegistry(string p) { }
     }
-    public class TopZIndexControlCollection : List<string> { public void AddRange(string[] s) => base.AddRange(s); }
-    public class DockManagerOptions { public bool ShowCaptionImage { get; set; } public bool HideImmediatelyOnAutoHide { get; set; } public bool ShowCaptionOnMouseHover { get; set; } public bool AllowDockToCenter2 { get; set; } public DefaultBoolean AllowDockToCenter { get; set; } }
+    public partial class TopZIndexControlCollection : List<string> { public void AddRange(string[] s) => base.AddRange(s); }
+    public partial class DockManagerOptions { public bool ShowCaptionImage { get; set; } public bool HideImmediatelyOnAutoHide { get; set; } public bool ShowCaptionOnMouseHover { get; set; } public bool AllowDockToCenter2 { get; set; } public DefaultBoolean AllowDockToCenter { get; set; } }
 }
-namespace DevExpress.XtraBars.Docking.Helpers { public class DockPanelHelper { } }
+namespace DevExpress.XtraBars.Docking.Helpers { public partial class DockPanelHelper { } }
 namespace DevExpress.XtraBars.Docking2010
 {
     /// <summary>The document manager of an MDI form: its view's documents are the MDI children.</summary>
-    public class DocumentManager : Component, ISupportInitialize
+    public partial class DocumentManager : Component, ISupportInitialize
     {
         public DocumentManager() { }
         public DocumentManager(IContainer c) { c?.Add(this); }
@@ -116,22 +116,22 @@ namespace DevExpress.XtraBars.Docking2010
         public void BeginUpdate() { }
         public void EndUpdate() { }
     }
-    public class DocumentManagerCustomization { }
-    public class FloatDocumentFormInfo { }
+    public partial class DocumentManagerCustomization { }
+    public partial class FloatDocumentFormInfo { }
 }
-namespace DevExpress.XtraBars.Docking2010.Customization { public class FlyoutDialog { public static DialogResult Show(Form owner, Control content) => DialogResult.None; } public class FlyoutAction { public string Caption { get; set; } public string Description { get; set; } } }
+namespace DevExpress.XtraBars.Docking2010.Customization { public partial class FlyoutDialog { public static DialogResult Show(Form owner, Control content) => DialogResult.None; } public class FlyoutAction { public string Caption { get; set; } public string Description { get; set; } } }
 namespace DevExpress.XtraBars.Docking2010.Views
 {
     public enum DockingViewStyle { Default, Classic, Light }
-    public class DocumentEventArgs : EventArgs { public DocumentEventArgs(BaseDocument d) { Document = d; } public BaseDocument Document { get; } }
+    public partial class DocumentEventArgs : EventArgs { public DocumentEventArgs(BaseDocument d) { Document = d; } public BaseDocument Document { get; } }
     public delegate void DocumentEventHandler(object sender, DocumentEventArgs e);
-    public class DocumentCancelEventArgs : CancelEventArgs { public DocumentCancelEventArgs(BaseDocument d) { Document = d; } public BaseDocument Document { get; } }
+    public partial class DocumentCancelEventArgs : CancelEventArgs { public DocumentCancelEventArgs(BaseDocument d) { Document = d; } public BaseDocument Document { get; } }
     public delegate void DocumentCancelEventHandler(object sender, DocumentCancelEventArgs e);
-    public class QueryControlEventArgs : DocumentEventArgs { public QueryControlEventArgs(BaseDocument d) : base(d) { } public Control Control { get; set; } }
+    public partial class QueryControlEventArgs : DocumentEventArgs { public QueryControlEventArgs(BaseDocument d) : base(d) { } public Control Control { get; set; } }
     public delegate void QueryControlEventHandler(object sender, QueryControlEventArgs e);
-    public class PopupMenuShowingEventArgs : EventArgs { public Utils.Menu.DXPopupMenu Menu { get; set; } = new Utils.Menu.DXPopupMenu(); public bool Cancel { get; set; } public object HitInfo { get; set; } public Point Point { get; set; } }
+    public partial class PopupMenuShowingEventArgs : EventArgs { public Utils.Menu.DXPopupMenu Menu { get; set; } = new Utils.Menu.DXPopupMenu(); public bool Cancel { get; set; } public object HitInfo { get; set; } public Point Point { get; set; } }
     public delegate void PopupMenuShowingEventHandler(object sender, PopupMenuShowingEventArgs e);
-    public class BaseDocument : Component
+    public partial class BaseDocument : Component
     {
         public string Caption { get; set; } = "";
         public string ControlName { get; set; }
@@ -151,11 +151,11 @@ namespace DevExpress.XtraBars.Docking2010.Views
         public DocumentProperties Properties { get; } = new DocumentProperties();
         public AppearanceObject Appearance2 { get; } = new AppearanceObject();
     }
-    public class BaseDocumentImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public Size SvgImageSize { get; set; } }
-    public class DocumentProperties { public Utils.DefaultBoolean AllowClose { get; set; } public Utils.DefaultBoolean AllowFloat { get; set; } public Utils.DefaultBoolean AllowActivate { get; set; } public Utils.DefaultBoolean AllowPin { get; set; } public Utils.DefaultBoolean ShowPinButton { get; set; } public Utils.DefaultBoolean AllowAnimation { get; set; } public Utils.DefaultBoolean AllowTabReordering { get; set; } public Utils.DefaultBoolean ShowInDocumentSelector { get; set; } public Utils.DefaultBoolean AllowFloatOnDoubleClick { get; set; } public Size MaxTabWidth2 { get; set; } public int MaxTabWidth { get; set; } public Utils.DefaultBoolean ShowTabHeader2 { get; set; } public Utils.DefaultBoolean AllowDock { get; set; } public Utils.DefaultBoolean AllowGlyphSkinning { get; set; } }
-    public class BaseDocumentCollection : List<BaseDocument> { public BaseDocument this[Control c] => this.FirstOrDefault(d => d.Control == c); }
-    public class BaseViewCollection : List<BaseView> { public void AddRange(BaseView[] v) => base.AddRange(v); }
-    public class BaseViewController
+    public partial class BaseDocumentImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public Size SvgImageSize { get; set; } }
+    public partial class DocumentProperties { public Utils.DefaultBoolean AllowClose { get; set; } public Utils.DefaultBoolean AllowFloat { get; set; } public Utils.DefaultBoolean AllowActivate { get; set; } public Utils.DefaultBoolean AllowPin { get; set; } public Utils.DefaultBoolean ShowPinButton { get; set; } public Utils.DefaultBoolean AllowAnimation { get; set; } public Utils.DefaultBoolean AllowTabReordering { get; set; } public Utils.DefaultBoolean ShowInDocumentSelector { get; set; } public Utils.DefaultBoolean AllowFloatOnDoubleClick { get; set; } public Size MaxTabWidth2 { get; set; } public int MaxTabWidth { get; set; } public Utils.DefaultBoolean ShowTabHeader2 { get; set; } public Utils.DefaultBoolean AllowDock { get; set; } public Utils.DefaultBoolean AllowGlyphSkinning { get; set; } }
+    public partial class BaseDocumentCollection : List<BaseDocument> { public BaseDocument this[Control c] => this.FirstOrDefault(d => d.Control == c); }
+    public partial class BaseViewCollection : List<BaseView> { public void AddRange(BaseView[] v) => base.AddRange(v); }
+    public partial class BaseViewController
     {
         readonly BaseView view;
         public BaseViewController(BaseView v) { view = v; }
@@ -175,7 +175,7 @@ namespace DevExpress.XtraBars.Docking2010.Views
         public bool ResetLayout() => true;
     }
     /// <summary>A document view: keeps the documents of the MDI children and raises their events.</summary>
-    public class BaseView : Component, ISupportInitialize
+    public partial class BaseView : Component, ISupportInitialize
     {
         public BaseView() { Controller = new BaseViewController(this); }
         public BaseView(IContainer c) : this() { c?.Add(this); }
@@ -246,7 +246,7 @@ namespace DevExpress.XtraBars.Docking2010.Views
 }
 namespace DevExpress.XtraBars.Docking2010.Views.Tabbed
 {
-    public class Document : BaseDocument
+    public partial class Document : BaseDocument
     {
         public Document() { }
         public Document(IContainer c) { c?.Add(this); }
@@ -254,11 +254,11 @@ namespace DevExpress.XtraBars.Docking2010.Views.Tabbed
         public int TabIndex2 { get; set; }
         public DocumentGroup Parent { get; set; }
     }
-    public class FloatDocumentContainerDocument : Document { }
-    public class DocumentGroup : Component { public BaseDocumentCollection Items { get; } = new BaseDocumentCollection(); public DocumentGroupProperties Properties { get; } = new DocumentGroupProperties(); }
-    public class DocumentGroupProperties { public bool ShowTabHeader2 { get; set; } public DefaultBoolean ShowTabHeader { get; set; } public XtraTab.ClosePageButtonShowMode ClosePageButtonShowMode { get; set; } public XtraTab.PinPageButtonShowMode PinPageButtonShowMode { get; set; } public XtraTab.TabHeaderLocation HeaderLocation { get; set; } public int MaxTabWidth { get; set; } public bool ShowDocumentSelectorButton { get; set; } = true; public bool HeaderAutoFill2 { get; set; } public DefaultBoolean HeaderAutoFill { get; set; } public XtraTab.TabOrientation HeaderOrientation { get; set; } public DefaultBoolean AllowMouseWheelScroll { get; set; } public XtraTab.TabPageImagePosition PageImagePosition { get; set; } public DefaultBoolean ShowPinButton2 { get; set; } public DefaultBoolean TabMiddleClickFiringMode2 { get; set; } public XtraTab.TabMiddleClickFiringMode TabMiddleClickFiringMode { get; set; } public DefaultBoolean CustomHeaderButtons2 { get; set; } public XtraTab.TabButtonShowMode TabButtonShowMode { get; set; } public DefaultBoolean MultiLine { get; set; } }
-    public class DocumentGroupCollection : List<DocumentGroup> { }
-    public class TabbedView : BaseView
+    public partial class FloatDocumentContainerDocument : Document { }
+    public partial class DocumentGroup : Component { public BaseDocumentCollection Items { get; } = new BaseDocumentCollection(); public DocumentGroupProperties Properties { get; } = new DocumentGroupProperties(); }
+    public partial class DocumentGroupProperties { public bool ShowTabHeader2 { get; set; } public DefaultBoolean ShowTabHeader { get; set; } public XtraTab.ClosePageButtonShowMode ClosePageButtonShowMode { get; set; } public XtraTab.PinPageButtonShowMode PinPageButtonShowMode { get; set; } public XtraTab.TabHeaderLocation HeaderLocation { get; set; } public int MaxTabWidth { get; set; } public bool ShowDocumentSelectorButton { get; set; } = true; public bool HeaderAutoFill2 { get; set; } public DefaultBoolean HeaderAutoFill { get; set; } public XtraTab.TabOrientation HeaderOrientation { get; set; } public DefaultBoolean AllowMouseWheelScroll { get; set; } public XtraTab.TabPageImagePosition PageImagePosition { get; set; } public DefaultBoolean ShowPinButton2 { get; set; } public DefaultBoolean TabMiddleClickFiringMode2 { get; set; } public XtraTab.TabMiddleClickFiringMode TabMiddleClickFiringMode { get; set; } public DefaultBoolean CustomHeaderButtons2 { get; set; } public XtraTab.TabButtonShowMode TabButtonShowMode { get; set; } public DefaultBoolean MultiLine { get; set; } }
+    public partial class DocumentGroupCollection : List<DocumentGroup> { }
+    public partial class TabbedView : BaseView
     {
         public TabbedView() { }
         public TabbedView(IContainer c) : base(c) { }
@@ -274,17 +274,17 @@ namespace DevExpress.XtraBars.Docking2010.Views.Tabbed
         public event EventHandler<EventArgs> CustomHeaderButtonClick2;
         protected override BaseDocument CreateDocument(Control c) => new Document { Control = c };
     }
-    public class TabbedViewAppearancePage { public AppearanceObject Header { get; } = new AppearanceObject(); public AppearanceObject HeaderActive { get; } = new AppearanceObject(); public AppearanceObject HeaderSelected { get; } = new AppearanceObject(); public AppearanceObject HeaderHotTracked { get; } = new AppearanceObject(); public AppearanceObject PageClient { get; } = new AppearanceObject(); }
+    public partial class TabbedViewAppearancePage { public AppearanceObject Header { get; } = new AppearanceObject(); public AppearanceObject HeaderActive { get; } = new AppearanceObject(); public AppearanceObject HeaderSelected { get; } = new AppearanceObject(); public AppearanceObject HeaderHotTracked { get; } = new AppearanceObject(); public AppearanceObject PageClient { get; } = new AppearanceObject(); }
 }
-namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI { public class WindowsUIView : BaseView { } }
+namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI { public partial class WindowsUIView : BaseView { } }
 namespace DevExpress.XtraBars.Ribbon
 {
     [Flags] public enum RibbonItemStyles { Default = 0, Large = 1, SmallWithText = 2, SmallWithoutText = 4, All = 7 }
     public enum RibbonControlStyle { Default, Office2007, Office2010, Office2013, Office2019, MacOffice, TabletOffice, OfficeUniversal }
     public enum ReduceOperationBehavior { Single, UntilAvailable }
     public enum ReduceOperationType { LargeButtons, SmallButtonsWithText, ButtonGroups, Gallery, CollapseGroup }
-    public class ReduceOperation { public ReduceOperationBehavior Behavior { get; set; } public RibbonPageGroup Group { get; set; } public string GroupName { get; set; } public int ItemLinkIndex { get; set; } public int ItemLinksCount { get; set; } public ReduceOperationType Operation { get; set; } }
-    public class RibbonPageGroup : Component
+    public partial class ReduceOperation { public ReduceOperationBehavior Behavior { get; set; } public RibbonPageGroup Group { get; set; } public string GroupName { get; set; } public int ItemLinkIndex { get; set; } public int ItemLinksCount { get; set; } public ReduceOperationType Operation { get; set; } }
+    public partial class RibbonPageGroup : Component
     {
         public RibbonPageGroup() { ItemLinks = new BarItemLinkCollection(); }
         public RibbonPageGroup(string text) : this() { Text = text; }
@@ -305,9 +305,9 @@ namespace DevExpress.XtraBars.Ribbon
         public event EventHandler<EventArgs> CaptionButtonClick2;
     }
     public enum RibbonPageGroupItemsLayout { Default, OneRow, TwoRows, ThreeRows }
-    public class RibbonPageGroupImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } }
-    public class RibbonPageGroupCollection : List<RibbonPageGroup> { readonly RibbonPage page; public RibbonPageGroupCollection(RibbonPage p) { page = p; } public new void Add(RibbonPageGroup g) { g.Page = page; base.Add(g); } public void AddRange(RibbonPageGroup[] g) { foreach (var x in g) Add(x); } public RibbonPageGroup this[string text] => this.FirstOrDefault(g => g.Text == text); public RibbonPageGroup GetGroupByName(string n) => this.FirstOrDefault(g => g.Name == n); }
-    public class RibbonPage : Component
+    public partial class RibbonPageGroupImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } }
+    public partial class RibbonPageGroupCollection : List<RibbonPageGroup> { readonly RibbonPage page; public RibbonPageGroupCollection(RibbonPage p) { page = p; } public new void Add(RibbonPageGroup g) { g.Page = page; base.Add(g); } public void AddRange(RibbonPageGroup[] g) { foreach (var x in g) Add(x); } public RibbonPageGroup this[string text] => this.FirstOrDefault(g => g.Text == text); public RibbonPageGroup GetGroupByName(string n) => this.FirstOrDefault(g => g.Name == n); }
+    public partial class RibbonPage : Component
     {
         public RibbonPage() { Groups = new RibbonPageGroupCollection(this); }
         public RibbonPage(string text) : this() { Text = text; }
@@ -327,11 +327,11 @@ namespace DevExpress.XtraBars.Ribbon
         public bool MergeOrder2 { get; set; }
         public int MergeOrder { get; set; }
     }
-    public class RibbonPageCollection : List<RibbonPage> { public void AddRange(RibbonPage[] p) => base.AddRange(p); public RibbonPage this[string text] => this.FirstOrDefault(p => p.Text == text); public RibbonPage GetPageByName(string n) => this.FirstOrDefault(p => p.Name == n); }
-    public class RibbonPageCategory : Component { public string Text { get; set; } public string Name { get; set; } public bool Visible { get; set; } = true; public Color Color { get; set; } public RibbonPageCollection Pages { get; } = new RibbonPageCollection(); public RibbonControl Control { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); }
-    public class RibbonPageCategoryCollection : List<RibbonPageCategory> { public void AddRange(RibbonPageCategory[] c) => base.AddRange(c); }
+    public partial class RibbonPageCollection : List<RibbonPage> { public void AddRange(RibbonPage[] p) => base.AddRange(p); public RibbonPage this[string text] => this.FirstOrDefault(p => p.Text == text); public RibbonPage GetPageByName(string n) => this.FirstOrDefault(p => p.Name == n); }
+    public partial class RibbonPageCategory : Component { public string Text { get; set; } public string Name { get; set; } public bool Visible { get; set; } = true; public Color Color { get; set; } public RibbonPageCollection Pages { get; } = new RibbonPageCollection(); public RibbonControl Control { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); }
+    public partial class RibbonPageCategoryCollection : List<RibbonPageCategory> { public void AddRange(RibbonPageCategory[] c) => base.AddRange(c); }
     /// <summary>A ribbon: its pages' item links are shown as a menu strip on top.</summary>
-    public class RibbonControl : Control, ISupportInitialize
+    public partial class RibbonControl : Control, ISupportInitialize
     {
         public RibbonControl() { Manager = new BarManager(); Dock = DockStyle.Top; Height = 24; }
         public BarManager Manager { get; }
@@ -375,13 +375,13 @@ namespace DevExpress.XtraBars.Ribbon
     }
     public enum ShowPageHeadersMode { Default, Show, Hide, ShowOnMultiplePages }
     public enum RibbonQuickAccessToolbarLocation { Default, Above, Below, Hidden }
-    public class RibbonQuickAccessToolbar { public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection(); public bool ShowCustomizeItem { get; set; } }
-    public class RibbonBarItems : List<BarItem> { public void AddRange(BarItem[] items) => base.AddRange(items); public BarItem FindById(int id) => this.FirstOrDefault(i => i.Id == id); }
-    public class RibbonStatusBar : Control { public RibbonControl Ribbon { get; set; } public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection(); }
-    public class RibbonForm : XtraEditors.XtraForm { public RibbonControl Ribbon { get; set; } public RibbonStatusBar StatusBar { get; set; } public bool AllowFormGlass2 { get; set; } public DefaultBoolean AllowFormGlass { get; set; } }
-    public class BackstageViewClientControl : Control { }
-    public class BackstageViewControl : Control { }
-    public class GalleryItem
+    public partial class RibbonQuickAccessToolbar { public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection(); public bool ShowCustomizeItem { get; set; } }
+    public partial class RibbonBarItems : List<BarItem> { public void AddRange(BarItem[] items) => base.AddRange(items); public BarItem FindById(int id) => this.FirstOrDefault(i => i.Id == id); }
+    public partial class RibbonStatusBar : Control { public RibbonControl Ribbon { get; set; } public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection(); }
+    public partial class RibbonForm : XtraEditors.XtraForm { public RibbonControl Ribbon { get; set; } public RibbonStatusBar StatusBar { get; set; } public bool AllowFormGlass2 { get; set; } public DefaultBoolean AllowFormGlass { get; set; } }
+    public partial class BackstageViewClientControl : Control { }
+    public partial class BackstageViewControl : Control { }
+    public partial class GalleryItem
     {
         public GalleryItem() { }
         public GalleryItem(Image image, string caption, string description) { Image = image; Caption = caption; Description = description; }
@@ -398,13 +398,13 @@ namespace DevExpress.XtraBars.Ribbon
         public SuperToolTip SuperTip { get; set; }
         public AppearanceObject AppearanceCaption2 { get; } = new AppearanceObject();
     }
-    public class GalleryItemImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public Image HoverImage { get; set; } public int ImageIndex { get; set; } = -1; }
-    public class GalleryItemCollection : List<GalleryItem> { public void AddRange(GalleryItem[] items) => base.AddRange(items); }
-    public class GalleryItemGroup { public GalleryItemGroup() { } public GalleryItemGroup(string caption) { Caption = caption; } public string Caption { get; set; } public bool Visible { get; set; } = true; public GalleryItemCollection Items { get; } = new GalleryItemCollection(); public object Tag { get; set; } public bool CaptionAlignment2 { get; set; } }
-    public class GalleryItemGroupCollection : List<GalleryItemGroup> { public void AddRange(GalleryItemGroup[] g) => base.AddRange(g); }
-    public class GalleryItemClickEventArgs : EventArgs { public GalleryItemClickEventArgs(GalleryItem item) { Item = item; } public GalleryItem Item { get; } }
+    public partial class GalleryItemImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public Image HoverImage { get; set; } public int ImageIndex { get; set; } = -1; }
+    public partial class GalleryItemCollection : List<GalleryItem> { public void AddRange(GalleryItem[] items) => base.AddRange(items); }
+    public partial class GalleryItemGroup { public GalleryItemGroup() { } public GalleryItemGroup(string caption) { Caption = caption; } public string Caption { get; set; } public bool Visible { get; set; } = true; public GalleryItemCollection Items { get; } = new GalleryItemCollection(); public object Tag { get; set; } public bool CaptionAlignment2 { get; set; } }
+    public partial class GalleryItemGroupCollection : List<GalleryItemGroup> { public void AddRange(GalleryItemGroup[] g) => base.AddRange(g); }
+    public partial class GalleryItemClickEventArgs : EventArgs { public GalleryItemClickEventArgs(GalleryItem item) { Item = item; } public GalleryItem Item { get; } }
     public delegate void GalleryItemClickEventHandler(object sender, GalleryItemClickEventArgs e);
-    public class StandaloneGallery
+    public partial class StandaloneGallery
     {
         public GalleryItemGroupCollection Groups { get; } = new GalleryItemGroupCollection();
         public bool ShowGroupCaption { get; set; } = true;
@@ -437,10 +437,10 @@ namespace DevExpress.XtraBars.Ribbon
         public void EndUpdate() { }
     }
     public enum GalleryAutoSize { None, Vertical }
-    public class GalleryAppearances { public AppearanceObject ItemCaptionAppearance2 { get; } = new AppearanceObject(); public GalleryItemAppearances ItemCaptionAppearance { get; } = new GalleryItemAppearances(); public GalleryItemAppearances ItemDescriptionAppearance { get; } = new GalleryItemAppearances(); public AppearanceObject GroupCaption { get; } = new AppearanceObject(); }
-    public class GalleryItemAppearances { public AppearanceObject Normal { get; } = new AppearanceObject(); public AppearanceObject Hovered { get; } = new AppearanceObject(); public AppearanceObject Pressed { get; } = new AppearanceObject(); }
+    public partial class GalleryAppearances { public AppearanceObject ItemCaptionAppearance2 { get; } = new AppearanceObject(); public GalleryItemAppearances ItemCaptionAppearance { get; } = new GalleryItemAppearances(); public GalleryItemAppearances ItemDescriptionAppearance { get; } = new GalleryItemAppearances(); public AppearanceObject GroupCaption { get; } = new AppearanceObject(); }
+    public partial class GalleryItemAppearances { public AppearanceObject Normal { get; } = new AppearanceObject(); public AppearanceObject Hovered { get; } = new AppearanceObject(); public AppearanceObject Pressed { get; } = new AppearanceObject(); }
     /// <summary>A gallery on a ListView (large icons): items raise ItemClick.</summary>
-    public class GalleryControl : Control
+    public partial class GalleryControl : Control
     {
         readonly ListView list = new ListView { Dock = DockStyle.Fill, View = View.LargeIcon, MultiSelect = false };
         public GalleryControl() { Controls.Add(list); list.ItemActivate += (s, e) => { if (list.SelectedItems.Count > 0) Gallery.RaiseDoubleClick((GalleryItem)list.SelectedItems[0].Tag); }; list.Click += (s, e) => { if (list.SelectedItems.Count > 0) Gallery.RaiseClick((GalleryItem)list.SelectedItems[0].Tag); }; }
@@ -453,26 +453,26 @@ namespace DevExpress.XtraBars.Ribbon
         public void RefreshItems() { list.Items.Clear(); foreach (var g in Gallery.Groups) foreach (var i in g.Items) list.Items.Add(new ListViewItem(i.Caption) { Tag = i }); }
         protected override void OnCreateControl() { base.OnCreateControl(); RefreshItems(); }
     }
-    public class GalleryControlClient : Control { }
+    public partial class GalleryControlClient : Control { }
 }
 namespace DevExpress.XtraBars.Ribbon.Gallery { public enum ItemCheckMode { None, SingleCheck, SingleRadio, Multiple, SingleRadioInGroup, SingleCheckInGroup } public enum ShowScrollBar { Auto, Show, Hide } public enum ImageSize2 { } }
-namespace DevExpress.XtraBars.Ribbon.ViewInfo { public class RibbonHitInfo { } }
+namespace DevExpress.XtraBars.Ribbon.ViewInfo { public partial class RibbonHitInfo { } }
 namespace DevExpress.XtraBars.Navigation
 {
     public enum ExpandElementMode { Single, Multiple }
-    public class AccordionControl : Control { }
-    public class OfficeNavigationBar : Control { }
-    public class TileNavPane : Control { }
-    public class NavigationFrame : Control { }
-    public class NavigationPage : Control { public string Caption { get; set; } }
+    public partial class AccordionControl : Control { }
+    public partial class OfficeNavigationBar : Control { }
+    public partial class TileNavPane : Control { }
+    public partial class NavigationFrame : Control { }
+    public partial class NavigationPage : Control { public string Caption { get; set; } }
 }
 namespace DevExpress.XtraBars.Alerter
 {
-    public class AlertInfo { public AlertInfo(string caption, string text) { Caption = caption; Text = text; } public AlertInfo(string caption, string text, Image image) : this(caption, text) { Image = image; } public string Caption { get; set; } public string Text { get; set; } public Image Image { get; set; } public object Tag { get; set; } public string HotTrackedText { get; set; } }
-    public class AlertClickEventArgs : EventArgs { public AlertInfo Info { get; set; } public object AlertForm { get; set; } }
+    public partial class AlertInfo { public AlertInfo(string caption, string text) { Caption = caption; Text = text; } public AlertInfo(string caption, string text, Image image) : this(caption, text) { Image = image; } public string Caption { get; set; } public string Text { get; set; } public Image Image { get; set; } public object Tag { get; set; } public string HotTrackedText { get; set; } }
+    public partial class AlertClickEventArgs : EventArgs { public AlertInfo Info { get; set; } public object AlertForm { get; set; } }
     public delegate void AlertClickEventHandler(object sender, AlertClickEventArgs e);
     /// <summary>Alert windows: each shown alert is kept (the last ones can be read back); no window pops up.</summary>
-    public class AlertControl : Component
+    public partial class AlertControl : Component
     {
         public AlertControl() { }
         public AlertControl(IContainer c) { c?.Add(this); }
@@ -502,11 +502,11 @@ namespace DevExpress.XtraBars.Alerter
     public enum AlertFormDisplaySpeed { Slow, Moderate, Fast }
     public enum AlertFormLoadAnimationType { FadeInFadeOut, SlideHorizontal, SlideVertical, MoveHorizontal, MoveVertical, Static }
 }
-namespace DevExpress.XtraBars.Helpers { public static class SkinHelper { public static void InitSkinPopupMenu(PopupMenu menu) { } public static void InitSkinGallery(object gallery) { } public static void InitSkinPaletteGallery(object gallery) { } } }
-namespace DevExpress.XtraBars.Controls { public static class Animator { public static bool AllowFadeAnimation { get; set; } = true; } }
-namespace DevExpress.XtraBars.Localization { public class BarLocalizer { public static BarLocalizer Active { get; set; } = new BarLocalizer(); } }
-namespace DevExpress.XtraBars.ViewInfo { public class BarLinkViewInfo { public BarItemLink Link { get; set; } public Rectangle Bounds { get; set; } } public class BarButtonLinkViewInfo : BarLinkViewInfo { } public class BarControlViewInfo { } }
-namespace DevExpress.XtraBars.Painters { public class BarPainter { public virtual void DrawBackground(Utils.Drawing.GraphicsInfoArgs e, ViewInfo.BarControlViewInfo info, object sourceInfo) { } protected virtual void DrawLink(Utils.Drawing.GraphicsInfoArgs e, ViewInfo.BarControlViewInfo viewInfo, ViewInfo.BarLinkViewInfo item) { } } public class SkinBarPainter : BarPainter { public SkinBarPainter(object paintStyle) { } } }
-namespace DevExpress.XtraBars.Styles { public class BarManagerPaintStyle { } }
-namespace DevExpress.XtraBars.Commands { public class BarItemCommand { } }
-namespace DevExpress.XtraBars.Commands.Ribbon { public class RibbonCommand { } }
+namespace DevExpress.XtraBars.Helpers { public static partial class SkinHelper { public static void InitSkinPopupMenu(PopupMenu menu) { } public static void InitSkinGallery(object gallery) { } public static void InitSkinPaletteGallery(object gallery) { } } }
+namespace DevExpress.XtraBars.Controls { public static partial class Animator { public static bool AllowFadeAnimation { get; set; } = true; } }
+namespace DevExpress.XtraBars.Localization { public partial class BarLocalizer { public static BarLocalizer Active { get; set; } = new BarLocalizer(); } }
+namespace DevExpress.XtraBars.ViewInfo { public partial class BarLinkViewInfo { public BarItemLink Link { get; set; } public Rectangle Bounds { get; set; } } public class BarButtonLinkViewInfo : BarLinkViewInfo { } public class BarControlViewInfo { } }
+namespace DevExpress.XtraBars.Painters { public partial class BarPainter { public virtual void DrawBackground(Utils.Drawing.GraphicsInfoArgs e, ViewInfo.BarControlViewInfo info, object sourceInfo) { } protected virtual void DrawLink(Utils.Drawing.GraphicsInfoArgs e, ViewInfo.BarControlViewInfo viewInfo, ViewInfo.BarLinkViewInfo item) { } } public class SkinBarPainter : BarPainter { public SkinBarPainter(object paintStyle) { } } }
+namespace DevExpress.XtraBars.Styles { public partial class BarManagerPaintStyle { } }
+namespace DevExpress.XtraBars.Commands { public partial class BarItemCommand { } }
+namespace DevExpress.XtraBars.Commands.Ribbon { public partial class RibbonCommand { } }

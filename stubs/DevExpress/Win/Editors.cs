@@ -35,7 +35,7 @@ namespace DevExpress.XtraEditors
     public enum ButtonStyle2 { }
 
     /// <summary>Base of the suite's controls: look-and-feel, style controller and tool tips kept as set.</summary>
-    public class BaseControl : Control
+    public partial class BaseControl : Control
     {
         public BaseControl() { LookAndFeel = new LookAndFeel.UserLookAndFeel(this); }
         public LookAndFeel.UserLookAndFeel LookAndFeel { get; }
@@ -56,7 +56,7 @@ namespace DevExpress.XtraEditors
         AppearanceObject Appearance { get; }
         LookAndFeel.UserLookAndFeel LookAndFeel { get; }
     }
-    public class StyleController : Component, IStyleController
+    public partial class StyleController : Component, IStyleController
     {
         public StyleController() { }
         public StyleController(IContainer c) { c?.Add(this); }
@@ -71,7 +71,7 @@ namespace DevExpress.XtraEditors
 
     /// <summary>An editor: hosts a Windows Forms control, keeps EditValue and raises its events.</summary>
     [DefaultBindingProperty("EditValue")]
-    public class BaseEdit : BaseControl
+    public partial class BaseEdit : BaseControl
     {
         readonly RepositoryItem properties;
         protected Control inner;
@@ -214,7 +214,7 @@ namespace DevExpress.XtraEditors
             try { return Convert.ChangeType(v, t); } catch { return v; }
         }
     }
-    public class InvalidValueExceptionEventArgs : EventArgs
+    public partial class InvalidValueExceptionEventArgs : EventArgs
     {
         public InvalidValueExceptionEventArgs(string errorText, object value) { ErrorText = errorText; Value = value; }
         public string ErrorText { get; set; }
@@ -227,7 +227,7 @@ namespace DevExpress.XtraEditors
     public delegate void InvalidValueExceptionEventHandler(object sender, InvalidValueExceptionEventArgs e);
 
     /// <summary>A text editor on a TextBox; a numeric or date mask parses the typed text back to its type.</summary>
-    public class TextEdit : BaseEdit
+    public partial class TextEdit : BaseEdit
     {
         protected TextBox Box => inner as TextBox;
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemTextEdit();
@@ -308,12 +308,12 @@ namespace DevExpress.XtraEditors
         protected override void OnLostFocus(EventArgs e) { base.OnLostFocus(e); }
         protected override void OnLeave(EventArgs e) { base.OnLeave(e); SyncInner(); }
     }
-    internal static class RepositoryItemTextEditX
+    internal static partial class RepositoryItemTextEditX
     {
         public static bool TextEditStyleIsDisabled(this RepositoryItemTextEdit p) => p is RepositoryItemButtonEdit b && b.TextEditStyle != TextEditStyles.Standard;
     }
-    public class TextBoxMaskBox : TextBox { }
-    public class MemoEdit : TextEdit
+    public partial class TextBoxMaskBox : TextBox { }
+    public partial class MemoEdit : TextEdit
     {
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemMemoEdit();
         protected override Control CreateInnerControl() { var t = (TextBox)base.CreateInnerControl(); t.Multiline = true; t.AcceptsReturn = true; t.ScrollBars = ScrollBars.Vertical; return t; }
@@ -322,7 +322,7 @@ namespace DevExpress.XtraEditors
         protected override Size DefaultEditSize => new Size(100, 96);
     }
     /// <summary>A text editor with buttons (Windows Forms Buttons beside the TextBox) that raise ButtonClick/ButtonPressed.</summary>
-    public class ButtonEdit : TextEdit
+    public partial class ButtonEdit : TextEdit
     {
         readonly FlowLayoutPanel buttonPanel = new FlowLayoutPanel { Dock = DockStyle.Right, AutoSize = true, WrapContents = false, Padding = Padding.Empty, Margin = Padding.Empty };
         public ButtonEdit()
@@ -360,7 +360,7 @@ namespace DevExpress.XtraEditors
         protected virtual void OnClickButton(ButtonPressedEventArgs e) { Properties.RaiseButtonClick(this, e); ButtonClick?.Invoke(this, e); }
         public override void OnPropertiesChanged() { base.OnPropertiesChanged(); BuildButtons(); }
     }
-    public class HyperLinkEdit : ButtonEdit
+    public partial class HyperLinkEdit : ButtonEdit
     {
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemHyperLinkEdit();
         public new RepositoryItemHyperLinkEdit Properties => (RepositoryItemHyperLinkEdit)((BaseEdit)this).Properties;
@@ -368,7 +368,7 @@ namespace DevExpress.XtraEditors
         public void ShowBrowser() { var e = new OpenLinkEventArgs(EditValue); OpenLink?.Invoke(this, e); if (!Properties.RaiseOpenLink(this, e) && !e.Handled && e.EditValue != null) try { System.Diagnostics.Process.Start(Convert.ToString(e.EditValue)); } catch { } }
     }
     /// <summary>An editor with a drop-down.</summary>
-    public class PopupBaseEdit : ButtonEdit
+    public partial class PopupBaseEdit : ButtonEdit
     {
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemPopupBase();
         public new RepositoryItemPopupBase Properties => (RepositoryItemPopupBase)((BaseEdit)this).Properties;
@@ -413,7 +413,7 @@ namespace DevExpress.XtraEditors
         public object PopupForm => null;
     }
     /// <summary>A combo editor on a ComboBox: the list is the Properties' items (or the lookup's rows).</summary>
-    public class ComboBoxEdit : PopupBaseEdit
+    public partial class ComboBoxEdit : PopupBaseEdit
     {
         protected ComboBox Combo => inner as ComboBox;
         bool comboUpdating;
@@ -495,7 +495,7 @@ namespace DevExpress.XtraEditors
         public override void SelectAll() { Combo?.SelectAll(); }
         public override string Text { get => Combo != null ? Combo.Text : base.Text; set { if (Combo != null) Combo.Text = value; else base.Text = value; } }
     }
-    public class ImageComboBoxEdit : ComboBoxEdit
+    public partial class ImageComboBoxEdit : ComboBoxEdit
     {
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemImageComboBox();
         public new RepositoryItemImageComboBox Properties => (RepositoryItemImageComboBox)((BaseEdit)this).Properties;
@@ -503,7 +503,7 @@ namespace DevExpress.XtraEditors
         protected override string ItemText(object item) => (item as ImageComboBoxItem)?.Description ?? Convert.ToString(item);
         public ImageComboBoxEdit() { Properties.TextEditStyle = TextEditStyles.DisableTextEditor; }
     }
-    public class MRUEdit : ComboBoxEdit
+    public partial class MRUEdit : ComboBoxEdit
     {
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemMRUEdit();
         public new RepositoryItemMRUEdit Properties => (RepositoryItemMRUEdit)((BaseEdit)this).Properties;
@@ -520,9 +520,9 @@ namespace DevExpress.XtraEditors
             }
         }
     }
-    public class FontEdit : ComboBoxEdit { }
+    public partial class FontEdit : ComboBoxEdit { }
     /// <summary>A lookup: a ComboBox over the data source's rows showing DisplayMember; EditValue is the ValueMember of the chosen row.</summary>
-    public class LookUpEditBase : ComboBoxEdit
+    public partial class LookUpEditBase : ComboBoxEdit
     {
         public LookUpEditBase() { Properties.Buttons.Clear(); Properties.TextEditStyle = TextEditStyles.Standard; }
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemLookUpEditBase();
@@ -545,33 +545,33 @@ namespace DevExpress.XtraEditors
         public object GetColumnValue(LookUpColumnInfo column) => GetColumnValue(column?.FieldName);
         public void RefreshEditValue2() => FillList();
     }
-    public class LookUpEdit : LookUpEditBase
+    public partial class LookUpEdit : LookUpEditBase
     {
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemLookUpEdit();
         public new RepositoryItemLookUpEdit Properties => (RepositoryItemLookUpEdit)((BaseEdit)this).Properties;
     }
-    public class GridLookUpEditBase : LookUpEditBase
+    public partial class GridLookUpEditBase : LookUpEditBase
     {
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemGridLookUpEditBase();
         public new RepositoryItemGridLookUpEditBase Properties => (RepositoryItemGridLookUpEditBase)((BaseEdit)this).Properties;
     }
-    public class GridLookUpEdit : GridLookUpEditBase
+    public partial class GridLookUpEdit : GridLookUpEditBase
     {
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemGridLookUpEdit();
         public new RepositoryItemGridLookUpEdit Properties => (RepositoryItemGridLookUpEdit)((BaseEdit)this).Properties;
     }
-    public class SearchLookUpEdit : GridLookUpEditBase
+    public partial class SearchLookUpEdit : GridLookUpEditBase
     {
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemSearchLookUpEdit();
         public new RepositoryItemSearchLookUpEdit Properties => (RepositoryItemSearchLookUpEdit)((BaseEdit)this).Properties;
     }
-    public class TreeListLookUpEdit : LookUpEditBase
+    public partial class TreeListLookUpEdit : LookUpEditBase
     {
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemTreeListLookUpEdit();
         public new RepositoryItemTreeListLookUpEdit Properties => (RepositoryItemTreeListLookUpEdit)((BaseEdit)this).Properties;
     }
     /// <summary>A date editor on a DateTimePicker; EditValue is the date or Nothing.</summary>
-    public class DateEdit : PopupBaseEdit
+    public partial class DateEdit : PopupBaseEdit
     {
         DateTimePicker Picker => inner as DateTimePicker;
         bool pickUpdating;
@@ -601,7 +601,7 @@ namespace DevExpress.XtraEditors
         protected override void ApplyReadOnly() { if (Picker != null) Picker.Enabled = !Properties.ReadOnly; }
         public override string Text { get => EditValue is DateTime d ? DisplayText : ""; set { if (DateTime.TryParse(value, out var d)) EditValue = d; else if (string.IsNullOrEmpty(value)) EditValue = null; } }
     }
-    public class TimeEdit : ButtonEdit
+    public partial class TimeEdit : ButtonEdit
     {
         DateTimePicker Picker => inner as DateTimePicker;
         bool pickUpdating;
@@ -619,18 +619,18 @@ namespace DevExpress.XtraEditors
         protected override void OnLeave(EventArgs e) { base.OnLeave(e); CloseUp?.Invoke(this, new CloseUpEventArgs(EditValue)); }
         protected override void UpdateInner() { if (Picker == null) return; pickUpdating = true; try { if (EditValue is DateTime d && d >= Picker.MinDate) Picker.Value = d; else if (EditValue is TimeSpan ts) Picker.Value = DateTime.Today + ts; } finally { pickUpdating = false; } }
     }
-    public class TimeSpanEdit : TimeEdit
+    public partial class TimeSpanEdit : TimeEdit
     {
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemTimeSpanEdit();
         public new RepositoryItemTimeSpanEdit Properties => (RepositoryItemTimeSpanEdit)((BaseEdit)this).Properties;
         public TimeSpan TimeSpan { get => EditValue is TimeSpan t ? t : EditValue is DateTime d ? d.TimeOfDay : TimeSpan.Zero; set => EditValue = value; }
     }
     /// <summary>A number editor on a NumericUpDown; EditValue and Value are decimal.</summary>
-    public class BaseSpinEdit : ButtonEdit
+    public partial class BaseSpinEdit : ButtonEdit
     {
         public BaseSpinEdit() { Properties.Buttons.Clear(); }
     }
-    public class SpinEdit : BaseSpinEdit
+    public partial class SpinEdit : BaseSpinEdit
     {
         NumericUpDown Num => inner as NumericUpDown;
         bool numUpdating;
@@ -666,7 +666,7 @@ namespace DevExpress.XtraEditors
         protected override void ApplyReadOnly() { if (Num != null) Num.ReadOnly = Properties.ReadOnly; }
     }
     /// <summary>A calculator editor: a TextBox holding a decimal Value.</summary>
-    public class CalcEdit : PopupBaseEdit
+    public partial class CalcEdit : PopupBaseEdit
     {
         public CalcEdit() { Properties.Buttons.Clear(); }
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemCalcEdit();
@@ -674,20 +674,20 @@ namespace DevExpress.XtraEditors
         public decimal Value { get { try { return EditValue == null || EditValue is DBNull ? 0m : Convert.ToDecimal(EditValue); } catch { return 0m; } } set => EditValue = value; }
         protected override object ParseText(string text) => text.Length == 0 ? null : decimal.TryParse(text, out var d) ? (object)d : EditValue;
     }
-    public class ColorEdit : PopupBaseEdit
+    public partial class ColorEdit : PopupBaseEdit
     {
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemColorEdit();
         public Color Color { get => EditValue is Color c ? c : EditValue is int i ? Color.FromArgb(i) : Color.Empty; set => EditValue = value; }
         protected override object ParseText(string text) { try { return ColorTranslator.FromHtml(text); } catch { return EditValue; } }
         public override string DisplayText => EditValue is Color c ? (c.IsNamedColor ? c.Name : ColorTranslator.ToHtml(c)) : base.DisplayText;
     }
-    public class ColorPickEdit : ColorEdit
+    public partial class ColorPickEdit : ColorEdit
     {
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemColorPickEdit();
         public new RepositoryItemColorPickEdit Properties => (RepositoryItemColorPickEdit)((BaseEdit)this).Properties;
     }
     /// <summary>A check box editor on a CheckBox; EditValue is ValueChecked/ValueUnchecked.</summary>
-    public class CheckEdit : BaseEdit
+    public partial class CheckEdit : BaseEdit
     {
         CheckBox Box => inner as CheckBox;
         bool boxUpdating;
@@ -740,7 +740,7 @@ namespace DevExpress.XtraEditors
         public void Toggle() => Checked = !Checked;
     }
     /// <summary>A picture editor on a PictureBox; EditValue is the image (or its bytes).</summary>
-    public class PictureEdit : BaseEdit
+    public partial class PictureEdit : BaseEdit
     {
         PictureBox Box => inner as PictureBox;
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemPictureEdit();
@@ -770,7 +770,7 @@ namespace DevExpress.XtraEditors
         public void SaveImage() { }
     }
     /// <summary>A radio group: one RadioButton per item; EditValue is the chosen item's value.</summary>
-    public class RadioGroup : BaseEdit
+    public partial class RadioGroup : BaseEdit
     {
         Panel Pnl => inner as Panel;
         bool radioUpdating;
@@ -802,7 +802,7 @@ namespace DevExpress.XtraEditors
         protected override void UpdateInner() { if (Pnl == null) return; radioUpdating = true; try { foreach (RadioButton rb in Pnl.Controls) rb.Checked = Repository.LookUpData.Same(((RadioGroupItem)rb.Tag).Value, EditValue); } finally { radioUpdating = false; } }
     }
     /// <summary>A checked combo: the chosen values are joined by SeparatorChar in EditValue.</summary>
-    public class CheckedComboBoxEdit : PopupBaseEdit
+    public partial class CheckedComboBoxEdit : PopupBaseEdit
     {
         public CheckedComboBoxEdit() { Properties.TextEditStyle = TextEditStyles.DisableTextEditor; }
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemCheckedComboBoxEdit();
@@ -824,10 +824,10 @@ namespace DevExpress.XtraEditors
             dd.Show(this, new Point(0, Height));
         }
     }
-    public class PopupContainerEdit : PopupBaseEdit
+    public partial class PopupContainerEdit : PopupBaseEdit
     {
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemPopupContainerEdit();
         public new RepositoryItemPopupContainerEdit Properties => (RepositoryItemPopupContainerEdit)((BaseEdit)this).Properties;
     }
-    public class PopupContainerControl : PanelControl { public PopupContainerEdit OwnerEdit { get; set; } }
+    public partial class PopupContainerControl : PanelControl { public PopupContainerEdit OwnerEdit { get; set; } }
 }

@@ -12,9 +12,9 @@ using DevExpress.XtraEditors.Controls;
 
 namespace DevExpress.XtraEditors
 {
-    public class FormShowMode2 { }
+    public partial class FormShowMode2 { }
     /// <summary>A skinnable form: a Windows Forms Form.</summary>
-    public class XtraForm : Form
+    public partial class XtraForm : Form
     {
         public XtraForm() { LookAndFeel = new LookAndFeel.UserLookAndFeel(this); }
         public LookAndFeel.UserLookAndFeel LookAndFeel { get; }
@@ -32,21 +32,21 @@ namespace DevExpress.XtraEditors
         public Color ActiveGlowColor { get; set; }
         public Color InactiveGlowColor { get; set; }
     }
-    public class FormIconOptions { public Image Image { get; set; } public object SvgImage { get; set; } public Icon Icon { get; set; } public bool ShowIcon { get; set; } = true; public Image LargeImage { get; set; } }
-    public class XtraUserControl : UserControl
+    public partial class FormIconOptions { public Image Image { get; set; } public object SvgImage { get; set; } public Icon Icon { get; set; } public bool ShowIcon { get; set; } = true; public Image LargeImage { get; set; } }
+    public partial class XtraUserControl : UserControl
     {
         public XtraUserControl() { LookAndFeel = new LookAndFeel.UserLookAndFeel(this); }
         public LookAndFeel.UserLookAndFeel LookAndFeel { get; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public string HtmlTemplate2 { get; set; }
     }
-    public class XtraScrollableControl : ScrollableControl
+    public partial class XtraScrollableControl : ScrollableControl
     {
         public LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new LookAndFeel.UserLookAndFeel(null);
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public bool FireScrollEventOnMouseWheel { get; set; }
     }
-    public class XtraPanel : Panel { }
+    public partial class XtraPanel : Panel { }
     /// <summary>A push button: a Windows Forms Button.</summary>
     public partial class BaseButton : Button
     {
@@ -91,13 +91,13 @@ namespace DevExpress.XtraEditors
         }
     }
     public enum AutoWidthMode { Default }
-    public class SimpleButtonImageOptions : EditorButtonImageOptions
+    public partial class SimpleButtonImageOptions : EditorButtonImageOptions
     {
         public ImageAlignToText ImageToTextAlignment { get; set; }
         public int ImageToTextIndent { get; set; }
     }
-    public class SimpleButton : BaseButton { }
-    public class CheckButton : SimpleButton
+    public partial class SimpleButton : BaseButton { }
+    public partial class CheckButton : SimpleButton
     {
         bool chk;
         public bool Checked { get => chk; set { if (chk == value) return; chk = value; if (value && GroupIndex > 0 && Parent != null) foreach (var b in Parent.Controls.OfType<CheckButton>()) if (b != this && b.GroupIndex == GroupIndex) b.Checked = false; CheckedChanged?.Invoke(this, EventArgs.Empty); Invalidate(); } }
@@ -107,7 +107,7 @@ namespace DevExpress.XtraEditors
         protected override void OnClick(EventArgs e) { if (!(Checked && GroupIndex > 0 && !AllowAllUnchecked)) Checked = !Checked; base.OnClick(e); }
     }
     public enum DropDownArrowStyle { Default, SplitButton, Show, Hide }
-    public class DropDownButton : SimpleButton
+    public partial class DropDownButton : SimpleButton
     {
         public IDXDropDownControl DropDownControl { get; set; }
         public DropDownArrowStyle DropDownArrowStyle { get; set; }
@@ -120,7 +120,7 @@ namespace DevExpress.XtraEditors
     }
     public interface IDXDropDownControl { void Show(object manager, Point p); void Hide(); bool Visible { get; } }
     /// <summary>A label: a Windows Forms Label.</summary>
-    public class LabelControl : Label
+    public partial class LabelControl : Label
     {
         public LabelControl() { LookAndFeel = new LookAndFeel.UserLookAndFeel(this); AutoSize = true; }
         public LookAndFeel.UserLookAndFeel LookAndFeel { get; }
@@ -158,16 +158,16 @@ namespace DevExpress.XtraEditors
             if (Image == null && ImageOptions.Image != null) Image = ImageOptions.Image;
         }
     }
-    public class LabelControlImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public ImageAlignment Alignment { get; set; } public int ImageIndex { get; set; } = -1; public object Images { get; set; } }
+    public partial class LabelControlImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public ImageAlignment Alignment { get; set; } public int ImageIndex { get; set; } = -1; public object Images { get; set; } }
     public enum ImageAlignment { Default }
     public enum LineOrientation { Default, Horizontal, Vertical }
     public enum LineStyle { Solid, Dash, Dot, DashDot, DashDotDot }
     public enum LabelLineLocation { Default, Top, Center, Bottom }
-    public class HyperlinkClickEventArgs : EventArgs { public string Link { get; set; } public string Text { get; set; } public MouseEventArgs MouseArgs { get; set; } }
+    public partial class HyperlinkClickEventArgs : EventArgs { public string Link { get; set; } public string Text { get; set; } public MouseEventArgs MouseArgs { get; set; } }
     public delegate void HyperlinkClickEventHandler(object sender, HyperlinkClickEventArgs e);
-    public class HyperlinkLabelControl : LabelControl { }
+    public partial class HyperlinkLabelControl : LabelControl { }
     /// <summary>A panel: a Windows Forms Panel.</summary>
-    public class PanelControl : Panel
+    public partial class PanelControl : Panel
     {
         public PanelControl() { LookAndFeel = new LookAndFeel.UserLookAndFeel(this); }
         public LookAndFeel.UserLookAndFeel LookAndFeel { get; }
@@ -186,7 +186,7 @@ namespace DevExpress.XtraEditors
         }
     }
     /// <summary>A panel with a caption (drawn on top like a GroupBox).</summary>
-    public class GroupControl : PanelControl
+    public partial class GroupControl : PanelControl
     {
         public GroupControl() { Padding = new Padding(2, 20, 2, 2); }
         public AppearanceObject AppearanceCaption { get; } = new AppearanceObject();
@@ -210,10 +210,10 @@ namespace DevExpress.XtraEditors
         }
     }
     public enum GroupElementLocation { Default, BeforeText, AfterText }
-    public class GroupCaptionImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public GroupElementLocation Location { get; set; } }
-    public class ButtonsPanelControl2 : List<object> { public void AddRange(object[] items) => base.AddRange(items); }
-    public class ButtonsPanelControl { }
-    public class SeparatorControl : Control
+    public partial class GroupCaptionImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public GroupElementLocation Location { get; set; } }
+    public partial class ButtonsPanelControl2 : List<object> { public void AddRange(object[] items) => base.AddRange(items); }
+    public partial class ButtonsPanelControl { }
+    public partial class SeparatorControl : Control
     {
         public SeparatorControl() { Height = 16; }
         public int LineThickness { get; set; } = 1;
@@ -223,7 +223,7 @@ namespace DevExpress.XtraEditors
         protected override void OnPaint(PaintEventArgs e) { base.OnPaint(e); e.Graphics.DrawLine(SystemPens.ControlDark, 0, Height / 2, Width, Height / 2); }
     }
     /// <summary>A split container: a Windows Forms SplitContainer.</summary>
-    public class SplitContainerControl : SplitContainer
+    public partial class SplitContainerControl : SplitContainer
     {
         public LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new LookAndFeel.UserLookAndFeel(null);
         public AppearanceObject Appearance { get; } = new AppearanceObject();
@@ -242,7 +242,7 @@ namespace DevExpress.XtraEditors
         public void SwapPanels() { }
         public void BeginInit2() { }
     }
-    public class ListBoxDrawItemEventArgs : EventArgs
+    public partial class ListBoxDrawItemEventArgs : EventArgs
     {
         public ListBoxDrawItemEventArgs(GraphicsCache cache, AppearanceObject appearance, Rectangle bounds, object item, int index, DrawItemState state) { Cache = cache; Appearance = appearance; Bounds = bounds; Item = item; Index = index; State = state; }
         public GraphicsCache Cache { get; }
@@ -256,7 +256,7 @@ namespace DevExpress.XtraEditors
         public void DefaultDraw() { }
     }
     public delegate void ListBoxDrawItemEventHandler(object sender, ListBoxDrawItemEventArgs e);
-    public class CustomItemDisplayTextEventArgs : EventArgs
+    public partial class CustomItemDisplayTextEventArgs : EventArgs
     {
         public CustomItemDisplayTextEventArgs(object item, string displayText) { Item = item; Value = item; DisplayText = displayText; }
         public object Item { get; }
@@ -265,7 +265,7 @@ namespace DevExpress.XtraEditors
     }
     public delegate void CustomItemDisplayTextEventHandler(object sender, CustomItemDisplayTextEventArgs e);
     /// <summary>A list box: a Windows Forms ListBox (Items, data source with DisplayMember/ValueMember).</summary>
-    public class BaseListBoxControl : ListBox
+    public partial class BaseListBoxControl : ListBox
     {
         public LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new LookAndFeel.UserLookAndFeel(null);
         public AppearanceObject Appearance { get; } = new AppearanceObject();
@@ -288,10 +288,10 @@ namespace DevExpress.XtraEditors
             if (CustomItemDisplayText != null) { var a = new CustomItemDisplayTextEventArgs(e.ListItem, Convert.ToString(e.Value)); CustomItemDisplayText(this, a); e.Value = a.DisplayText; }
         }
     }
-    public class ListBoxControl : BaseListBoxControl { }
-    public class ImageListBoxControl : ListBoxControl { public object ImageList2 { get; set; } }
+    public partial class ListBoxControl : BaseListBoxControl { }
+    public partial class ImageListBoxControl : ListBoxControl { public object ImageList2 { get; set; } }
     /// <summary>A checked list: a ListBox whose items carry a check state, drawn with a check box.</summary>
-    public class CheckedListBoxControl : BaseListBoxControl
+    public partial class CheckedListBoxControl : BaseListBoxControl
     {
         public CheckedListBoxControl() { DrawMode = DrawMode.OwnerDrawFixed; ItemHeight = 18; }
         public new CheckedListBoxItemCollection Items { get; } = new CheckedListBoxItemCollectionHost();
@@ -337,8 +337,8 @@ namespace DevExpress.XtraEditors
             public CheckedListBoxItemCollectionHost() { CollectionChanged += (s, e) => Owner?.ItemsChanged(); }
         }
     }
-    public class CheckedIndexCollection : List<int> { }
-    public class ProgressBarControl : ProgressBar
+    public partial class CheckedIndexCollection : List<int> { }
+    public partial class ProgressBarControl : ProgressBar
     {
         public Repository.RepositoryItemProgressBar Properties { get; } = new Repository.RepositoryItemProgressBar();
         public int Position { get => Value; set => Value = Math.Max(Minimum, Math.Min(Maximum, value)); }
@@ -349,21 +349,21 @@ namespace DevExpress.XtraEditors
         protected override void OnCreateControl() { base.OnCreateControl(); Minimum = Properties.Minimum; Maximum = Properties.Maximum; }
         public object EditValue { get => Value; set => Position = Convert.ToInt32(value); }
     }
-    public class MarqueeProgressBarControl : ProgressBar
+    public partial class MarqueeProgressBarControl : ProgressBar
     {
         public MarqueeProgressBarControl() { Style = ProgressBarStyle.Marquee; }
         public Repository.RepositoryItemMarqueeProgressBar Properties { get; } = new Repository.RepositoryItemMarqueeProgressBar();
         public object EditValue { get; set; }
     }
-    public class ZoomTrackBarControl : TrackBar
+    public partial class ZoomTrackBarControl : TrackBar
     {
         public Repository.RepositoryItemZoomTrackBar Properties { get; } = new Repository.RepositoryItemZoomTrackBar();
         public object EditValue { get => Value; set => Value = Math.Max(Minimum, Math.Min(Maximum, Convert.ToInt32(value))); }
         public event EventHandler EditValueChanged { add => ValueChanged += value; remove => ValueChanged -= value; }
         protected override void OnCreateControl() { base.OnCreateControl(); Minimum = Properties.Minimum; Maximum = Properties.Maximum; SmallChange = Properties.SmallChange; LargeChange = Properties.LargeChange; }
     }
-    public class TrackBarControl : ZoomTrackBarControl { }
-    public class XtraInputBoxArgs
+    public partial class TrackBarControl : ZoomTrackBarControl { }
+    public partial class XtraInputBoxArgs
     {
         public XtraInputBoxArgs() { }
         public XtraInputBoxArgs(IWin32Window owner, string prompt, string caption, object defaultResponse) { Owner = owner; Prompt = prompt; Caption = caption; DefaultResponse = defaultResponse; }
@@ -378,7 +378,7 @@ namespace DevExpress.XtraEditors
         public IWin32Window Owner2 { get; set; }
     }
     /// <summary>An input box: a small form with the prompt, an editor and OK/Cancel.</summary>
-    public static class XtraInputBox
+    public static partial class XtraInputBox
     {
         public static string Show(string prompt, string title, string defaultResponse) => Convert.ToString(Show(new XtraInputBoxArgs(null, prompt, title, defaultResponse)));
         public static string Show(IWin32Window owner, string prompt, string title, string defaultResponse) => Convert.ToString(Show(new XtraInputBoxArgs(owner, prompt, title, defaultResponse)));
@@ -399,7 +399,7 @@ namespace DevExpress.XtraEditors
         }
         public static T Show<T>(string prompt, string title, T defaultResponse) { var r = Show(new XtraInputBoxArgs(null, prompt, title, defaultResponse)); return r == null ? default(T) : (T)Convert.ChangeType(r, typeof(T)); }
     }
-    public class XtraMessageBoxArgs
+    public partial class XtraMessageBoxArgs
     {
         public XtraMessageBoxArgs() { }
         public XtraMessageBoxArgs(IWin32Window owner, string text, string caption, DialogResult[] buttons, Icon icon, int defaultButtonIndex) { Owner = owner; Text = text; Caption = caption; Buttons = buttons; Icon = icon; DefaultButtonIndex = defaultButtonIndex; }
@@ -414,9 +414,9 @@ namespace DevExpress.XtraEditors
         public MessageBoxAutoCloseOptions AutoCloseOptions { get; } = new MessageBoxAutoCloseOptions();
         public bool DoNotShowAgainCheckBoxVisible { get; set; }
     }
-    public class MessageBoxAutoCloseOptions { public int Delay { get; set; } public bool ShowTimerOnDefaultButton { get; set; } }
+    public partial class MessageBoxAutoCloseOptions { public int Delay { get; set; } public bool ShowTimerOnDefaultButton { get; set; } }
     /// <summary>A message box: handed on to the Windows Forms MessageBox. A test may set Answer to reply without showing it.</summary>
-    public static class XtraMessageBox
+    public static partial class XtraMessageBox
     {
         public static bool AllowHtmlText { get; set; }
         public static bool SmartTextWrap { get; set; }
@@ -451,7 +451,7 @@ namespace DevExpress.XtraEditors
             return Do(args.Owner, args.Text, args.Caption, mb, MessageBoxIcon.None, 0);
         }
     }
-    public static class XtraDialog
+    public static partial class XtraDialog
     {
         public static DialogResult Show(Control content, string caption) => Show(null, content, caption, MessageBoxButtons.OKCancel);
         public static DialogResult Show(Control content, string caption, MessageBoxButtons buttons) => Show(null, content, caption, buttons);
@@ -468,17 +468,17 @@ namespace DevExpress.XtraEditors
             }
         }
     }
-    public class SearchControl : TextEdit
+    public partial class SearchControl : TextEdit
     {
         public object Client { get; set; }
         public new RepositoryItemSearchControl Properties => (RepositoryItemSearchControl)base.Properties;
         protected override Repository.RepositoryItem CreateRepositoryItem() => new RepositoryItemSearchControl();
     }
-    public class RepositoryItemSearchControl : Repository.RepositoryItemButtonEdit { public bool ShowClearButton { get; set; } = true; public bool ShowSearchButton { get; set; } = true; public int FindDelay { get; set; } }
-    public class FilterChangedEventArgs : EventArgs { public FilterChangedAction Action { get; set; } public object CurrentNode { get; set; } }
+    public partial class RepositoryItemSearchControl : Repository.RepositoryItemButtonEdit { public bool ShowClearButton { get; set; } = true; public bool ShowSearchButton { get; set; } = true; public int FindDelay { get; set; } }
+    public partial class FilterChangedEventArgs : EventArgs { public FilterChangedAction Action { get; set; } public object CurrentNode { get; set; } }
     public enum FilterChangedAction { }
-    public class FilterTextChangedEventArgs : EventArgs { public string Text { get; set; } public bool IsValid { get; set; } }
-    public class XtraFolderBrowserDialog : Component
+    public partial class FilterTextChangedEventArgs : EventArgs { public string Text { get; set; } public bool IsValid { get; set; } }
+    public partial class XtraFolderBrowserDialog : Component
     {
         readonly FolderBrowserDialog d = new FolderBrowserDialog();
         public XtraFolderBrowserDialog() { }
@@ -492,7 +492,7 @@ namespace DevExpress.XtraEditors
         public FolderBrowserDialogStyle DialogStyle { get; set; }
     }
     public enum FolderBrowserDialogStyle { Compact, Wide }
-    public class XtraOpenFileDialog : Component
+    public partial class XtraOpenFileDialog : Component
     {
         readonly OpenFileDialog d = new OpenFileDialog();
         public XtraOpenFileDialog() { }
@@ -507,7 +507,7 @@ namespace DevExpress.XtraEditors
         public DialogResult ShowDialog() => d.ShowDialog();
         public DialogResult ShowDialog(IWin32Window owner) => d.ShowDialog(owner);
     }
-    public class XtraSaveFileDialog : Component
+    public partial class XtraSaveFileDialog : Component
     {
         readonly SaveFileDialog d = new SaveFileDialog();
         public XtraSaveFileDialog() { }

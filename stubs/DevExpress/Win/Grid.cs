@@ -23,7 +23,7 @@ namespace DevExpress.Data
     public enum SummaryItemType { Sum, Min, Max, Count, Average, Custom, None }
     public enum UnboundColumnType2 { }
     public enum CustomSummaryProcess { Start, Calculate, Finalize }
-    public class SelectionChangedEventArgs : EventArgs
+    public partial class SelectionChangedEventArgs : EventArgs
     {
         public SelectionChangedEventArgs() { }
         public SelectionChangedEventArgs(CollectionChangeAction action, int controllerRow) { Action = action; ControllerRow = controllerRow; }
@@ -31,10 +31,10 @@ namespace DevExpress.Data
         public int ControllerRow { get; }
     }
     public delegate void SelectionChangedEventHandler(object sender, SelectionChangedEventArgs e);
-    public class BaseGridController { }
-    public class CurrencyDataController : BaseGridController { }
-    public class DataController : BaseGridController { }
-    public class CustomSummaryEventArgs : EventArgs
+    public partial class BaseGridController { }
+    public partial class CurrencyDataController : BaseGridController { }
+    public partial class DataController : BaseGridController { }
+    public partial class CustomSummaryEventArgs : EventArgs
     {
         public object Item { get; set; }
         public object TotalValue { get; set; }
@@ -48,10 +48,10 @@ namespace DevExpress.Data
         public object GetValue(string fieldName) => null;
     }
     public delegate void CustomSummaryEventHandler(object sender, CustomSummaryEventArgs e);
-    public class CustomSummaryExistEventArgs : EventArgs { public bool Exists { get; set; } = true; public object Item { get; set; } public bool IsTotalSummary { get; set; } public bool IsGroupSummary { get; set; } public int GroupRowHandle { get; set; } }
+    public partial class CustomSummaryExistEventArgs : EventArgs { public bool Exists { get; set; } = true; public object Item { get; set; } public bool IsTotalSummary { get; set; } public bool IsGroupSummary { get; set; } public int GroupRowHandle { get; set; } }
     public delegate void CustomSummaryExistEventHandler(object sender, CustomSummaryExistEventArgs e);
 }
-namespace DevExpress.Data.Details { public class DetailInfo { public string Caption { get; set; } public int RelationIndex { get; set; } } }
+namespace DevExpress.Data.Details { public partial class DetailInfo { public string Caption { get; set; } public int RelationIndex { get; set; } } }
 
 namespace DevExpress.XtraGrid
 {
@@ -60,7 +60,7 @@ namespace DevExpress.XtraGrid
     public enum VirtualMasterDetailMode { Default, Disabled }
     public enum FixedStyle2 { }
     /// <summary>A conditional appearance: rows or cells whose value meets the condition get its Appearance.</summary>
-    public class StyleFormatCondition
+    public partial class StyleFormatCondition
     {
         public StyleFormatCondition() { }
         public StyleFormatCondition(FormatConditionEnum condition) { Condition = condition; }
@@ -95,7 +95,7 @@ namespace DevExpress.XtraGrid
             return false;
         }
     }
-    public class StyleFormatConditionCollection : CollectionBase, IEnumerable<StyleFormatCondition>
+    public partial class StyleFormatConditionCollection : CollectionBase, IEnumerable<StyleFormatCondition>
     {
         public StyleFormatCondition this[int i] => (StyleFormatCondition)List[i];
         public StyleFormatCondition this[object tag] => this.FirstOrDefault(c => Equals(c.Tag, tag));
@@ -107,23 +107,23 @@ namespace DevExpress.XtraGrid
         public void EndUpdate() { }
         public new IEnumerator<StyleFormatCondition> GetEnumerator() { foreach (StyleFormatCondition c in List) yield return c; }
     }
-    public class GridFormatRule { public GridColumn Column { get; set; } public string Name { get; set; } public bool ApplyToRow { get; set; } public object Rule { get; set; } public bool Enabled { get; set; } = true; }
-    public class GridFormatRuleCollection : List<GridFormatRule> { public GridFormatRule AddRule(object rule) { var r = new GridFormatRule { Rule = rule }; Add(r); return r; } }
-    public class GridLevelNode
+    public partial class GridFormatRule { public GridColumn Column { get; set; } public string Name { get; set; } public bool ApplyToRow { get; set; } public object Rule { get; set; } public bool Enabled { get; set; } = true; }
+    public partial class GridFormatRuleCollection : List<GridFormatRule> { public GridFormatRule AddRule(object rule) { var r = new GridFormatRule { Rule = rule }; Add(r); return r; } }
+    public partial class GridLevelNode
     {
         public string RelationName { get; set; }
         public BaseView LevelTemplate { get; set; }
         public GridLevelNodeCollection Nodes { get; } = new GridLevelNodeCollection();
     }
-    public class GridLevelNodeCollection : List<GridLevelNode> { public GridLevelNode Add(string relationName, BaseView template) { var n = new GridLevelNode { RelationName = relationName, LevelTemplate = template }; Add(n); return n; } public void AddRange(GridLevelNode[] n) => base.AddRange(n); }
-    public class GridLevelTree : GridLevelNode { }
-    public class ViewRepositoryCollection : List<BaseView> { public void AddRange(BaseView[] views) { foreach (var v in views) if (!Contains(v)) Add(v); } }
-    public class ControlNavigator : Control { public NavigatorButtons Buttons { get; } = new NavigatorButtons(); public NavigatorButtonsTextLocation2 TextLocation { get; set; } }
-    public class NavigatorButtons { public bool CancelEditVisible { get; set; } }
+    public partial class GridLevelNodeCollection : List<GridLevelNode> { public GridLevelNode Add(string relationName, BaseView template) { var n = new GridLevelNode { RelationName = relationName, LevelTemplate = template }; Add(n); return n; } public void AddRange(GridLevelNode[] n) => base.AddRange(n); }
+    public partial class GridLevelTree : GridLevelNode { }
+    public partial class ViewRepositoryCollection : List<BaseView> { public void AddRange(BaseView[] views) { foreach (var v in views) if (!Contains(v)) Add(v); } }
+    public partial class ControlNavigator : Control { public NavigatorButtons Buttons { get; } = new NavigatorButtons(); public NavigatorButtonsTextLocation2 TextLocation { get; set; } }
+    public partial class NavigatorButtons { public bool CancelEditVisible { get; set; } }
     public enum NavigatorButtonsTextLocation2 { }
-    public class GridControlNavigator : ControlNavigator { }
+    public partial class GridControlNavigator : ControlNavigator { }
     /// <summary>The grid: hosts a DataGridView that shows its MainView over DataSource.</summary>
-    public class GridControl : Control, ISupportInitialize
+    public partial class GridControl : Control, ISupportInitialize
     {
         public const int InvalidRowHandle = int.MinValue;
         public const int NewItemRowHandle = int.MinValue + 1;
@@ -239,9 +239,9 @@ namespace DevExpress.XtraGrid
 
 namespace DevExpress.XtraGrid.Registrator
 {
-    public class BaseInfoRegistrator { public virtual string ViewName => ""; public virtual BaseView CreateView(GridControl grid) => null; }
-    public class GridInfoRegistrator : BaseInfoRegistrator { public override string ViewName => "GridView"; public override BaseView CreateView(GridControl grid) => new GridView(grid); public virtual Views.Base.ViewInfo.BaseViewInfo CreateViewInfo(BaseView view) => new Views.Base.ViewInfo.BaseViewInfo(); public virtual Views.Base.Handler.BaseViewHandler CreateHandler(BaseView view) => new Views.Base.Handler.BaseViewHandler(view); }
-    public class InfoCollection : List<BaseInfoRegistrator> { }
+    public partial class BaseInfoRegistrator { public virtual string ViewName => ""; public virtual BaseView CreateView(GridControl grid) => null; }
+    public partial class GridInfoRegistrator : BaseInfoRegistrator { public override string ViewName => "GridView"; public override BaseView CreateView(GridControl grid) => new GridView(grid); public virtual Views.Base.ViewInfo.BaseViewInfo CreateViewInfo(BaseView view) => new Views.Base.ViewInfo.BaseViewInfo(); public virtual Views.Base.Handler.BaseViewHandler CreateHandler(BaseView view) => new Views.Base.Handler.BaseViewHandler(view); }
+    public partial class InfoCollection : List<BaseInfoRegistrator> { }
 }
 
 namespace DevExpress.XtraGrid.Columns
@@ -251,7 +251,7 @@ namespace DevExpress.XtraGrid.Columns
     public enum ColumnFilterPopupMode { Default, Classic, Excel }
     public enum AutoFilterCondition { Default, Like, Equals, Contains, BeginsWith, EndsWith, DoesNotContain, DoesNotEqual, Greater, GreaterOrEqual, Less, LessOrEqual }
     public enum ShowButtonModeEnum2 { }
-    public class OptionsColumn
+    public partial class OptionsColumn
     {
         public bool AllowEdit { get; set; } = true;
         public bool ReadOnly { get; set; }
@@ -276,7 +276,7 @@ namespace DevExpress.XtraGrid.Columns
         public bool AllowCellMerge { get; set; }
         public bool AllowSummaryMenu { get; set; } = true;
     }
-    public class OptionsColumnFilter
+    public partial class OptionsColumnFilter
     {
         public bool AllowFilter { get; set; } = true;
         public bool AllowAutoFilter { get; set; } = true;
@@ -291,7 +291,7 @@ namespace DevExpress.XtraGrid.Columns
         public bool FilterBySortField2 { get; set; }
         public DefaultBoolean FilterBySortField { get; set; }
     }
-    public class GridColumnSummaryItem
+    public partial class GridColumnSummaryItem
     {
         public GridColumnSummaryItem() { }
         public GridColumnSummaryItem(SummaryItemType type) { SummaryType = type; }
@@ -306,15 +306,15 @@ namespace DevExpress.XtraGrid.Columns
         public void SetSummary(SummaryItemType type, string format) { SummaryType = type; DisplayFormat = format; }
         public string GetDisplayText(object value, bool b = false) => string.IsNullOrEmpty(DisplayFormat) ? Convert.ToString(value) : string.Format(DisplayFormat, value);
     }
-    public class GridColumnSummaryItemCollection : List<GridColumnSummaryItem>
+    public partial class GridColumnSummaryItemCollection : List<GridColumnSummaryItem>
     {
         public GridColumnSummaryItem Add(SummaryItemType type, string fieldName, string displayFormat) { var s = new GridColumnSummaryItem(type, fieldName, displayFormat); Add(s); return s; }
         public GridColumnSummaryItem Add(SummaryItemType type) { var s = new GridColumnSummaryItem(type); Add(s); return s; }
         public void AddRange(GridColumnSummaryItem[] items) => base.AddRange(items);
     }
-    public class GridColumnImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public int ImageIndex { get; set; } = -1; public StringAlignment Alignment { get; set; } }
+    public partial class GridColumnImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public int ImageIndex { get; set; } = -1; public StringAlignment Alignment { get; set; } }
     /// <summary>A grid column: which field it shows, how and whether.</summary>
-    public class GridColumn : Component
+    public partial class GridColumn : Component
     {
         int visibleIndex = -1; bool visible;
         public GridColumn() { }
@@ -377,7 +377,7 @@ namespace DevExpress.XtraGrid.Columns
     }
     public enum ColumnSortMode { Default, Value, DisplayText, Custom }
     public enum UnboundDataType2 { }
-    public class ColumnFilterInfo
+    public partial class ColumnFilterInfo
     {
         public ColumnFilterInfo() { }
         public ColumnFilterInfo(string filterString) { FilterString = filterString; }
@@ -391,13 +391,13 @@ namespace DevExpress.XtraGrid.Columns
         public string DisplayText { get; set; }
     }
     public enum ColumnFilterType { None, Value, Custom, AutoFilter }
-    public class GridColumnSortInfo
+    public partial class GridColumnSortInfo
     {
         public GridColumnSortInfo(GridColumn column, ColumnSortOrder order) { Column = column; SortOrder = order; }
         public GridColumn Column { get; }
         public ColumnSortOrder SortOrder { get; }
     }
-    public class GridColumnSortInfoCollection : List<GridColumnSortInfo>
+    public partial class GridColumnSortInfoCollection : List<GridColumnSortInfo>
     {
         internal ColumnView View;
         public GridColumnSortInfo Add(GridColumn column, ColumnSortOrder order) { var s = new GridColumnSortInfo(column, order); Add(s); column.SortIndex = Count - 1; return s; }
@@ -409,7 +409,7 @@ namespace DevExpress.XtraGrid.Columns
         public void EndUpdate() { View?.OnSortChanged(); }
     }
     /// <summary>The columns of a view.</summary>
-    public class GridColumnCollection : CollectionBase, IEnumerable<GridColumn>
+    public partial class GridColumnCollection : CollectionBase, IEnumerable<GridColumn>
     {
         public GridColumnCollection(ColumnView view) { View = view; }
         public ColumnView View { get; }
@@ -432,7 +432,7 @@ namespace DevExpress.XtraGrid.Columns
         protected override void OnClearComplete() => View.ColumnsChanged();
         public new IEnumerator<GridColumn> GetEnumerator() { foreach (GridColumn c in List) yield return c; }
     }
-    public class GridColumnReadOnlyCollection : List<GridColumn>
+    public partial class GridColumnReadOnlyCollection : List<GridColumn>
     {
         public GridColumnReadOnlyCollection() { }
         public GridColumnReadOnlyCollection(IEnumerable<GridColumn> c) : base(c) { }

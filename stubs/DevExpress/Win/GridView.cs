@@ -28,7 +28,7 @@ namespace DevExpress.XtraGrid.Views.Grid
     public enum DetailMode { Default, Classic, Embedded, ExtendedSync }
     public enum GridMenuType { User, Summary, Column, Group, Row, AutoFilter }
     public enum GridState { Normal, Editing, ColumnDragging, ColumnSizing, Selection }
-    public class GridViewAppearances : BaseAppearanceCollection
+    public partial class GridViewAppearances : BaseAppearanceCollection
     {
         public AppearanceObject Row => Get("Row");
         public AppearanceObject FocusedRow => Get("FocusedRow");
@@ -60,27 +60,27 @@ namespace DevExpress.XtraGrid.Views.Grid
         public AppearanceObject GroupButton => Get("GroupButton");
         public AppearanceObject FocusedRow2 => Get("FocusedRow2");
     }
-    public class GridOptionsView : ColumnViewOptionsView { public bool ShowChildrenInGroupPanel2 { get; set; } }
-    public class GridOptionsBehavior : ColumnViewOptionsBehavior { }
-    public class GridOptionsCustomization : ColumnViewOptionsCustomization { }
-    public class GridOptionsMenu : ColumnViewOptionsMenu { }
-    public class GridOptionsHint : ColumnViewOptionsHint { }
-    public class GridOptionsNavigation : ColumnViewOptionsNavigation { }
-    public class GridOptionsDetail : ColumnViewOptionsDetail { }
-    public class GridOptionsSelection : ColumnViewOptionsSelection { }
-    public class GridGroupSummaryItem : GridColumnSummaryItem
+    public partial class GridOptionsView : ColumnViewOptionsView { public bool ShowChildrenInGroupPanel2 { get; set; } }
+    public partial class GridOptionsBehavior : ColumnViewOptionsBehavior { }
+    public partial class GridOptionsCustomization : ColumnViewOptionsCustomization { }
+    public partial class GridOptionsMenu : ColumnViewOptionsMenu { }
+    public partial class GridOptionsHint : ColumnViewOptionsHint { }
+    public partial class GridOptionsNavigation : ColumnViewOptionsNavigation { }
+    public partial class GridOptionsDetail : ColumnViewOptionsDetail { }
+    public partial class GridOptionsSelection : ColumnViewOptionsSelection { }
+    public partial class GridGroupSummaryItem : GridColumnSummaryItem
     {
         public GridGroupSummaryItem() { }
         public GridGroupSummaryItem(SummaryItemType type, string fieldName, GridColumn showInColumn, string displayFormat) : base(type, fieldName, displayFormat) { ShowInGroupColumnFooter = showInColumn; }
         public GridColumn ShowInGroupColumnFooter { get; set; }
     }
-    public class GridGroupSummaryItemCollection : List<GridGroupSummaryItem>
+    public partial class GridGroupSummaryItemCollection : List<GridGroupSummaryItem>
     {
         public GridGroupSummaryItem Add(SummaryItemType type, string fieldName, GridColumn showInColumn, string displayFormat) { var s = new GridGroupSummaryItem(type, fieldName, showInColumn, displayFormat); Add(s); return s; }
         public GridGroupSummaryItem Add(SummaryItemType type, string fieldName, GridColumn showInColumn) => Add(type, fieldName, showInColumn, "");
         public void AddRange(GridGroupSummaryItem[] items) => base.AddRange(items);
     }
-    public class RowCellStyleEventArgs : EventArgs
+    public partial class RowCellStyleEventArgs : EventArgs
     {
         public RowCellStyleEventArgs(int rowHandle, GridColumn column, GridRowCellState state, AppearanceObject appearance) { RowHandle = rowHandle; Column = column; State = state; Appearance = appearance; }
         public int RowHandle { get; }
@@ -91,7 +91,7 @@ namespace DevExpress.XtraGrid.Views.Grid
     }
     [Flags] public enum GridRowCellState { Default = 0, Focused = 1, Selected = 2, FocusedCell = 4, GridFocused = 8, Dirty = 16, Even = 32, Odd = 64 }
     public delegate void RowCellStyleEventHandler(object sender, RowCellStyleEventArgs e);
-    public class RowStyleEventArgs : EventArgs
+    public partial class RowStyleEventArgs : EventArgs
     {
         public RowStyleEventArgs(int rowHandle, AppearanceObject appearance, GridRowCellState state) { RowHandle = rowHandle; Appearance = appearance; State = state; }
         public int RowHandle { get; }
@@ -100,14 +100,14 @@ namespace DevExpress.XtraGrid.Views.Grid
         public bool HighPriority { get; set; }
     }
     public delegate void RowStyleEventHandler(object sender, RowStyleEventArgs e);
-    public class RowClickEventArgs : DXMouseEventArgs
+    public partial class RowClickEventArgs : DXMouseEventArgs
     {
         public RowClickEventArgs(MouseEventArgs e, int rowHandle) : base(e.Button, e.Clicks, e.X, e.Y, e.Delta) { RowHandle = rowHandle; }
         public int RowHandle { get; }
         public Point Location2 => Location;
     }
     public delegate void RowClickEventHandler(object sender, RowClickEventArgs e);
-    public class RowCellClickEventArgs : DXMouseEventArgs
+    public partial class RowCellClickEventArgs : DXMouseEventArgs
     {
         public RowCellClickEventArgs(MouseEventArgs e, int rowHandle, GridColumn column, object cellValue) : base(e.Button, e.Clicks, e.X, e.Y, e.Delta) { RowHandle = rowHandle; Column = column; CellValue = cellValue; }
         public int RowHandle { get; }
@@ -115,7 +115,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public object CellValue { get; }
     }
     public delegate void RowCellClickEventHandler(object sender, RowCellClickEventArgs e);
-    public class CustomRowCellEditEventArgs : EventArgs
+    public partial class CustomRowCellEditEventArgs : EventArgs
     {
         public CustomRowCellEditEventArgs(int rowHandle, GridColumn column, XtraEditors.Repository.RepositoryItem item) { RowHandle = rowHandle; Column = column; RepositoryItem = item; }
         public int RowHandle { get; }
@@ -123,7 +123,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public XtraEditors.Repository.RepositoryItem RepositoryItem { get; set; }
     }
     public delegate void CustomRowCellEditEventHandler(object sender, CustomRowCellEditEventArgs e);
-    public class PopupMenuShowingEventArgs : EventArgs
+    public partial class PopupMenuShowingEventArgs : EventArgs
     {
         public PopupMenuShowingEventArgs(GridMenuType menuType, Menu.GridViewMenu menu, GridHitInfo hitInfo, bool allow) { MenuType = menuType; Menu = menu; HitInfo = hitInfo; Allow = allow; Point = hitInfo?.HitPoint ?? Point.Empty; }
         public GridMenuType MenuType { get; }
@@ -134,16 +134,16 @@ namespace DevExpress.XtraGrid.Views.Grid
         public bool ShowCustomMenu2 { get; set; }
     }
     public delegate void PopupMenuShowingEventHandler(object sender, PopupMenuShowingEventArgs e);
-    public class GridMenuItemClickEventArgs : EventArgs { public GridColumn Column { get; set; } public GridMenuType MenuType { get; set; } public DXMenuItem DXMenuItem { get; set; } public bool Handled { get; set; } public SummaryItemType SummaryType { get; set; } public string SummaryFormat { get; set; } }
+    public partial class GridMenuItemClickEventArgs : EventArgs { public GridColumn Column { get; set; } public GridMenuType MenuType { get; set; } public DXMenuItem DXMenuItem { get; set; } public bool Handled { get; set; } public SummaryItemType SummaryType { get; set; } public string SummaryFormat { get; set; } }
     public delegate void GridMenuItemClickEventHandler(object sender, GridMenuItemClickEventArgs e);
-    public class MasterRowGetLevelDefaultViewEventArgs : EventArgs { public int RowHandle { get; set; } public int RelationIndex { get; set; } public BaseView DefaultView { get; set; } }
+    public partial class MasterRowGetLevelDefaultViewEventArgs : EventArgs { public int RowHandle { get; set; } public int RelationIndex { get; set; } public BaseView DefaultView { get; set; } }
     public delegate void MasterRowGetLevelDefaultViewEventHandler(object sender, MasterRowGetLevelDefaultViewEventArgs e);
-    public class MasterRowEmptyEventArgs : EventArgs { public int RowHandle { get; set; } public int RelationIndex { get; set; } public bool IsEmpty { get; set; } }
-    public class MasterRowGetChildListEventArgs : EventArgs { public int RowHandle { get; set; } public int RelationIndex { get; set; } public IList ChildList { get; set; } }
-    public class MasterRowGetRelationNameEventArgs : EventArgs { public int RowHandle { get; set; } public int RelationIndex { get; set; } public string RelationName { get; set; } }
-    public class MasterRowGetRelationCountEventArgs : EventArgs { public int RowHandle { get; set; } public int RelationCount { get; set; } }
-    public class FilterPopupDateEventArgs : EventArgs { public GridColumn Column { get; set; } public List<object> List { get; } = new List<object>(); }
-    public class RowIndicatorCustomDrawEventArgs : EventArgs
+    public partial class MasterRowEmptyEventArgs : EventArgs { public int RowHandle { get; set; } public int RelationIndex { get; set; } public bool IsEmpty { get; set; } }
+    public partial class MasterRowGetChildListEventArgs : EventArgs { public int RowHandle { get; set; } public int RelationIndex { get; set; } public IList ChildList { get; set; } }
+    public partial class MasterRowGetRelationNameEventArgs : EventArgs { public int RowHandle { get; set; } public int RelationIndex { get; set; } public string RelationName { get; set; } }
+    public partial class MasterRowGetRelationCountEventArgs : EventArgs { public int RowHandle { get; set; } public int RelationCount { get; set; } }
+    public partial class FilterPopupDateEventArgs : EventArgs { public GridColumn Column { get; set; } public List<object> List { get; } = new List<object>(); }
+    public partial class RowIndicatorCustomDrawEventArgs : EventArgs
     {
         public RowIndicatorCustomDrawEventArgs(GraphicsCache cache, int rowHandle, Rectangle bounds) { Cache = cache; RowHandle = rowHandle; Bounds = bounds; Info = new IndicatorObjectInfoArgs(); }
         public GraphicsCache Cache { get; }
@@ -155,21 +155,21 @@ namespace DevExpress.XtraGrid.Views.Grid
         public bool Handled { get; set; }
         public void DefaultDraw() { }
     }
-    public class IndicatorObjectInfoArgs : Utils.Drawing.StyleObjectInfoArgs { public string DisplayText { get; set; } public int ImageIndex { get; set; } = -1; public bool IsRowIndicator { get; set; } = true; }
+    public partial class IndicatorObjectInfoArgs : Utils.Drawing.StyleObjectInfoArgs { public string DisplayText { get; set; } public int ImageIndex { get; set; } = -1; public bool IsRowIndicator { get; set; } = true; }
     public delegate void RowIndicatorCustomDrawEventHandler(object sender, RowIndicatorCustomDrawEventArgs e);
-    public class FooterCellCustomDrawEventArgs : EventArgs { public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public GridColumn Column { get; set; } public bool Handled { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public Utils.Drawing.ObjectInfoArgs Info { get; set; } public void DefaultDraw() { } }
+    public partial class FooterCellCustomDrawEventArgs : EventArgs { public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public GridColumn Column { get; set; } public bool Handled { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public Utils.Drawing.ObjectInfoArgs Info { get; set; } public void DefaultDraw() { } }
     public delegate void FooterCellCustomDrawEventHandler(object sender, FooterCellCustomDrawEventArgs e);
-    public class CustomDrawEventArgs : EventArgs { public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public bool Handled { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public void DefaultDraw() { } }
+    public partial class CustomDrawEventArgs : EventArgs { public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public bool Handled { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public void DefaultDraw() { } }
     public delegate void CustomDrawEventHandler(object sender, CustomDrawEventArgs e);
-    public class ColumnHeaderCustomDrawEventArgs : CustomDrawEventArgs { public GridColumn Column { get; set; } public Utils.Drawing.HeaderObjectInfoArgs Info { get; set; } }
+    public partial class ColumnHeaderCustomDrawEventArgs : CustomDrawEventArgs { public GridColumn Column { get; set; } public Utils.Drawing.HeaderObjectInfoArgs Info { get; set; } }
     public delegate void ColumnHeaderCustomDrawEventHandler(object sender, ColumnHeaderCustomDrawEventArgs e);
-    public class CustomFilterDisplayTextEventArgs : EventArgs { public object Value { get; set; } public Data.Filtering.CriteriaOperator Criteria { get; set; } public bool Handled { get; set; } }
-    public class CalcRowHeightEventArgs : EventArgs { public int RowHandle { get; set; } public int RowHeight { get; set; } }
+    public partial class CustomFilterDisplayTextEventArgs : EventArgs { public object Value { get; set; } public Data.Filtering.CriteriaOperator Criteria { get; set; } public bool Handled { get; set; } }
+    public partial class CalcRowHeightEventArgs : EventArgs { public int RowHandle { get; set; } public int RowHeight { get; set; } }
     public delegate void RowHeightEventHandler(object sender, CalcRowHeightEventArgs e);
-    public class DragObjectDropEventArgs : EventArgs { public object DragObject { get; set; } public object DropInfo { get; set; } }
+    public partial class DragObjectDropEventArgs : EventArgs { public object DragObject { get; set; } public object DropInfo { get; set; } }
 
     /// <summary>The table view, drawn by the grid control's DataGridView.</summary>
-    public class GridView : ColumnView
+    public partial class GridView : ColumnView
     {
         public GridView() { }
         public GridView(GridControl grid) : base(grid) { }
@@ -468,9 +468,9 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridView CreateCopy2() => new GridView();
     }
     public enum VirtualMasterDetailMode2 { }
-    public class FormatRuleExpressionEditorEventArgs : EventArgs { public object Form { get; set; } public object ExpressionEditor { get; set; } }
-    public class FormatRuleManagerFormEventArgs : EventArgs { public Form Form { get; set; } }
-    public class GridViewInfoOld_ : BaseViewInfo
+    public partial class FormatRuleExpressionEditorEventArgs : EventArgs { public object Form { get; set; } public object ExpressionEditor { get; set; } }
+    public partial class FormatRuleManagerFormEventArgs : EventArgs { public Form Form { get; set; } }
+    public partial class GridViewInfoOld_ : BaseViewInfo
     {
         public virtual int MinRowHeight => 20;
         public GridViewInfoOld_(GridView v) { View = v; }
@@ -484,19 +484,19 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridCellInfo GetGridCellInfo(GridHitInfo hi) => null;
         public int CalcRowHeight2() => 20;
     }
-    public class GridViewRects { public Rectangle Rows { get; set; } public Rectangle ColumnPanel { get; set; } public Rectangle Footer { get; set; } public Rectangle IndicatorWidth2 { get; set; } public int IndicatorWidth { get; set; } public Rectangle Client { get; set; } public Rectangle Scroll { get; set; } public Rectangle Bounds { get; set; } }
-    public class GridColumnsInfo : List<GridColumnInfoArgs> { public GridColumnInfoArgs this[GridColumn c] => this.FirstOrDefault(x => x.Column == c); }
-    public class GridColumnInfoArgs : Utils.Drawing.HeaderObjectInfoArgs { public GridColumn Column { get; set; } }
-    public class GridRowInfoCollection : List<GridRowInfo> { }
+    public partial class GridViewRects { public Rectangle Rows { get; set; } public Rectangle ColumnPanel { get; set; } public Rectangle Footer { get; set; } public Rectangle IndicatorWidth2 { get; set; } public int IndicatorWidth { get; set; } public Rectangle Client { get; set; } public Rectangle Scroll { get; set; } public Rectangle Bounds { get; set; } }
+    public partial class GridColumnsInfo : List<GridColumnInfoArgs> { public GridColumnInfoArgs this[GridColumn c] => this.FirstOrDefault(x => x.Column == c); }
+    public partial class GridColumnInfoArgs : Utils.Drawing.HeaderObjectInfoArgs { public GridColumn Column { get; set; } }
+    public partial class GridRowInfoCollection : List<GridRowInfo> { }
 }
-namespace DevExpress.XtraGrid.Views.Grid.Customization { public class CustomizationForm : Form { public CustomizationForm(Grid.GridView v) { View = v; } public Grid.GridView View { get; } protected virtual void CreateListBox() { } protected virtual XtraEditors.Customization.CustomizationListBoxBase CreateCustomizationListBox() => new XtraEditors.Customization.CustomizationListBoxBase(); } }
-namespace DevExpress.XtraGrid.Views.Grid.Handler { public class GridHandler : Base.Handler.BaseViewHandler { public GridHandler(Grid.GridView v) : base(v) { } protected virtual bool OnKeyDown(KeyEventArgs e) => false; } }
-namespace DevExpress.XtraGrid.Views.Grid.Drawing { public class GridViewDrawArgs { public Grid.ViewInfo.GridViewInfo ViewInfo { get; set; } public GraphicsCache Cache { get; set; } } }
+namespace DevExpress.XtraGrid.Views.Grid.Customization { public partial class CustomizationForm : Form { public CustomizationForm(Grid.GridView v) { View = v; } public Grid.GridView View { get; } protected virtual void CreateListBox() { } protected virtual XtraEditors.Customization.CustomizationListBoxBase CreateCustomizationListBox() => new XtraEditors.Customization.CustomizationListBoxBase(); } }
+namespace DevExpress.XtraGrid.Views.Grid.Handler { public partial class GridHandler : Base.Handler.BaseViewHandler { public GridHandler(Grid.GridView v) : base(v) { } protected virtual bool OnKeyDown(KeyEventArgs e) => false; } }
+namespace DevExpress.XtraGrid.Views.Grid.Drawing { public partial class GridViewDrawArgs { public Grid.ViewInfo.GridViewInfo ViewInfo { get; set; } public GraphicsCache Cache { get; set; } } }
 namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
 {
-    public class GridViewInfo : GridViewInfoOld_ { public GridViewInfo(Grid.GridView v) : base(v) { } }
+    public partial class GridViewInfo : GridViewInfoOld_ { public GridViewInfo(Grid.GridView v) : base(v) { } }
     public enum GridHitTest { None, Column, ColumnEdge, ColumnFilterButton, ColumnPanel, ColumnButton, Row, RowCell, RowIndicator, RowPreview, RowDetail, RowEdge, Footer, GroupPanel, GroupPanelColumn, EmptyRow, FilterPanel, IndicatorHeaderPanel, VScrollBar, HScrollBar, Band, BandPanel, RowGroupButton, CustomizationForm, FixedLeftDiv, FixedRightDiv, MasterTabPageHeader, RowFooter, ViewCaption, CellButton }
-    public class GridHitInfo
+    public partial class GridHitInfo
     {
         public Grid.GridView View { get; set; }
         public Point HitPoint { get; set; }
@@ -517,14 +517,14 @@ namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
         public Views.BandedGrid.GridBand Band { get; set; }
         public bool InBandPanel => false;
     }
-    public class GridRowInfo { public int RowHandle { get; set; } public Rectangle Bounds { get; set; } public Rectangle DataBounds { get; set; } public bool IsGroupRow { get; set; } public int VisibleIndex { get; set; } }
-    public class GridDataRowInfo : GridRowInfo { public GridCellInfoCollection Cells { get; } = new GridCellInfoCollection(); }
-    public class GridCellInfoCollection : List<GridCellInfo> { }
-    public class GridCellInfo { public GridColumn Column { get; set; } public int RowHandle { get; set; } public Rectangle Bounds { get; set; } public Rectangle CellValueRect { get; set; } public object CellValue { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public object ViewInfo { get; set; } public GridRowInfo RowInfo { get; set; } }
+    public partial class GridRowInfo { public int RowHandle { get; set; } public Rectangle Bounds { get; set; } public Rectangle DataBounds { get; set; } public bool IsGroupRow { get; set; } public int VisibleIndex { get; set; } }
+    public partial class GridDataRowInfo : GridRowInfo { public GridCellInfoCollection Cells { get; } = new GridCellInfoCollection(); }
+    public partial class GridCellInfoCollection : List<GridCellInfo> { }
+    public partial class GridCellInfo { public GridColumn Column { get; set; } public int RowHandle { get; set; } public Rectangle Bounds { get; set; } public Rectangle CellValueRect { get; set; } public object CellValue { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public object ViewInfo { get; set; } public GridRowInfo RowInfo { get; set; } }
 }
 namespace DevExpress.XtraGrid.Menu
 {
-    public class GridViewMenu : DXPopupMenu
+    public partial class GridViewMenu : DXPopupMenu
     {
         public GridViewMenu(Views.Grid.GridView view) { View = view; }
         protected virtual void CreateItems() { }
@@ -536,14 +536,14 @@ namespace DevExpress.XtraGrid.Menu
         public void Remove(object id) { }
         public DXMenuItem Find(object id) => null;
     }
-    public class GridViewColumnMenu : GridViewMenu { public GridViewColumnMenu(Views.Grid.GridView view) : base(view) { } public GridColumn Column { get; set; } public void Init(GridColumn c) { Column = c; } }
-    public class GridViewGroupPanelMenu : GridViewMenu { public GridViewGroupPanelMenu(Views.Grid.GridView view) : base(view) { } }
-    public class GridViewFooterMenu : GridViewMenu { public GridViewFooterMenu(Views.Grid.GridView view) : base(view) { } }
+    public partial class GridViewColumnMenu : GridViewMenu { public GridViewColumnMenu(Views.Grid.GridView view) : base(view) { } public GridColumn Column { get; set; } public void Init(GridColumn c) { Column = c; } }
+    public partial class GridViewGroupPanelMenu : GridViewMenu { public GridViewGroupPanelMenu(Views.Grid.GridView view) : base(view) { } }
+    public partial class GridViewFooterMenu : GridViewMenu { public GridViewFooterMenu(Views.Grid.GridView view) : base(view) { } }
 }
 namespace DevExpress.XtraGrid.Localization
 {
     public enum GridStringId { MenuColumnChooseColumn, MenuColumnColumnCustomization, MenuColumnBestFit, MenuColumnClearFilter, MenuColumnFilterEditor, MenuColumnFindFilterShow, MenuColumnFindFilterHide, MenuColumnAutoFilterRowShow, MenuColumnAutoFilterRowHide, MenuColumnSortAscending, MenuColumnSortDescending, MenuColumnClearSorting, MenuColumnGroup, MenuColumnUnGroup, MenuColumnShowColumn, MenuColumnRemoveColumn, MenuGroupPanelShow, MenuGroupPanelHide, MenuColumnGroupBox, MenuFooterSum, MenuFooterMin, MenuFooterMax, MenuFooterCount, MenuFooterAverage, MenuFooterNone }
-    public class GridLocalizer
+    public partial class GridLocalizer
     {
         public static GridLocalizer Active { get; set; } = new GridLocalizer();
         public virtual string GetLocalizedString(GridStringId id) => id.ToString();
@@ -551,7 +551,7 @@ namespace DevExpress.XtraGrid.Localization
 }
 namespace DevExpress.XtraGrid.Views.BandedGrid
 {
-    public class GridBand
+    public partial class GridBand
     {
         public string Caption { get; set; } = "";
         public string Name { get; set; }
@@ -567,15 +567,15 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
         public int RowCount { get; set; } = 1;
         public GridBand ParentBand { get; set; }
     }
-    public class OptionsBand { public bool ShowCaption { get; set; } = true; public bool AllowMove { get; set; } = true; public bool AllowSize { get; set; } = true; public bool AllowHotTrack { get; set; } = true; public bool ShowInCustomizationForm { get; set; } = true; public bool FixedWidth { get; set; } public bool AllowPress { get; set; } = true; }
-    public class GridBandColumnCollection : List<BandedGridColumn> { public void AddRange(BandedGridColumn[] c) => base.AddRange(c); }
-    public class GridBandCollection : List<GridBand>
+    public partial class OptionsBand { public bool ShowCaption { get; set; } = true; public bool AllowMove { get; set; } = true; public bool AllowSize { get; set; } = true; public bool AllowHotTrack { get; set; } = true; public bool ShowInCustomizationForm { get; set; } = true; public bool FixedWidth { get; set; } public bool AllowPress { get; set; } = true; }
+    public partial class GridBandColumnCollection : List<BandedGridColumn> { public void AddRange(BandedGridColumn[] c) => base.AddRange(c); }
+    public partial class GridBandCollection : List<GridBand>
     {
         public GridBand AddBand(string caption) { var b = new GridBand { Caption = caption }; Add(b); return b; }
         public void AddRange(GridBand[] b) => base.AddRange(b);
         public GridBand this[string name] => this.FirstOrDefault(b => b.Name == name);
     }
-    public class BandedGridColumn : GridColumn
+    public partial class BandedGridColumn : GridColumn
     {
         public GridBand OwnerBand { get; set; }
         public int RowIndex { get; set; }
@@ -583,7 +583,7 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
         public bool AutoFillDown { get; set; }
         public int RowCount { get; set; } = 1;
     }
-    public class BandedGridView : Views.Grid.GridView
+    public partial class BandedGridView : Views.Grid.GridView
     {
         public BandedGridView() { }
         public BandedGridView(GridControl g) : base(g) { }
@@ -596,10 +596,10 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
         protected override GridColumn CreateColumn() => new BandedGridColumn();
         public BandedGridColumnCollection2 BandedColumns { get; } = new BandedGridColumnCollection2();
     }
-    public class BandedGridColumnCollection2 : List<BandedGridColumn> { }
-    public class BandEventArgs : EventArgs { public BandEventArgs(GridBand b) { Band = b; } public GridBand Band { get; } }
-    public class BandedGridOptionsView : Views.Grid.GridOptionsView { }
-    public class AdvBandedGridView : BandedGridView
+    public partial class BandedGridColumnCollection2 : List<BandedGridColumn> { }
+    public partial class BandEventArgs : EventArgs { public BandEventArgs(GridBand b) { Band = b; } public GridBand Band { get; } }
+    public partial class BandedGridOptionsView : Views.Grid.GridOptionsView { }
+    public partial class AdvBandedGridView : BandedGridView
     {
         public AdvBandedGridView() { }
         public AdvBandedGridView(GridControl g) : base(g) { }
@@ -608,6 +608,6 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
 }
 namespace DevExpress.XtraGrid.Registrator
 {
-    public class BandedGridInfoRegistrator : GridInfoRegistrator { public override string ViewName => "BandedGridView"; public override Views.Base.BaseView CreateView(GridControl grid) => new Views.BandedGrid.BandedGridView(grid); }
-    public class AdvBandedGridInfoRegistrator : BandedGridInfoRegistrator { public override string ViewName => "AdvBandedGridView"; public override Views.Base.BaseView CreateView(GridControl grid) => new Views.BandedGrid.AdvBandedGridView(grid); }
+    public partial class BandedGridInfoRegistrator : GridInfoRegistrator { public override string ViewName => "BandedGridView"; public override Views.Base.BaseView CreateView(GridControl grid) => new Views.BandedGrid.BandedGridView(grid); }
+    public partial class AdvBandedGridInfoRegistrator : BandedGridInfoRegistrator { public override string ViewName => "AdvBandedGridView"; public override Views.Base.BaseView CreateView(GridControl grid) => new Views.BandedGrid.AdvBandedGridView(grid); }
 }

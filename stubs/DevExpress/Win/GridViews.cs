@@ -20,8 +20,8 @@ namespace DevExpress.XtraGrid.Views.Base
     public enum ScrollVisibility { Auto, Never, Always }
     public enum ShowButtonModeEnum { Default, ShowAlways, ShowForFocusedRow, ShowForFocusedCell, ShowOnlyInEditor }
     public enum ColumnViewOptionsSelectionMode2 { }
-    public class ViewAppearances : BaseAppearanceCollection { }
-    public class ColumnViewOptionsBehavior
+    public partial class ViewAppearances : BaseAppearanceCollection { }
+    public partial class ColumnViewOptionsBehavior
     {
         public bool Editable { get; set; } = true;
         public bool ReadOnly { get; set; }
@@ -57,7 +57,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool SummariesIgnoreNullValues { get; set; }
         public bool AllowHeaderItemClick { get; set; }
     }
-    public class ColumnViewOptionsView
+    public partial class ColumnViewOptionsView
     {
         public bool ShowGroupPanel { get; set; } = true;
         public bool ShowIndicator { get; set; } = true;
@@ -113,7 +113,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool ShowBands { get; set; } = true;
     }
     public enum GroupFooterShowMode2 { }
-    public class ColumnViewOptionsSelection
+    public partial class ColumnViewOptionsSelection
     {
         public bool MultiSelect { get; set; }
         public Grid.GridMultiSelectMode MultiSelectMode { get; set; }
@@ -130,7 +130,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public DefaultBoolean ShowCheckBoxSelectorInGroupRow { get; set; }
         public string CheckBoxSelectorField { get; set; }
     }
-    public class ColumnViewOptionsFind
+    public partial class ColumnViewOptionsFind
     {
         public bool AlwaysVisible { get; set; }
         public bool AllowFindPanel { get; set; } = true;
@@ -148,7 +148,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool ShowSearchNavButtons { get; set; }
     }
     public enum FindMode { Default, Always, FindClick }
-    public class ColumnViewOptionsFilter
+    public partial class ColumnViewOptionsFilter
     {
         public bool AllowFilterEditor { get; set; } = true;
         public bool AllowMRUFilterList { get; set; } = true;
@@ -176,7 +176,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public XtraEditors.FilterControlAllowAggregateEditing FilterEditorAggregateEditing { get; set; }
     }
     public enum FilterMode2 { Default, Extended, Smart }
-    public class ColumnViewOptionsPrint
+    public partial class ColumnViewOptionsPrint
     {
         public bool PrintSelectedRowsOnly { get; set; }
         public bool PrintPreview { get; set; }
@@ -194,35 +194,35 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool PrintFilterInfo { get; set; }
         public void Reset() { PrintSelectedRowsOnly = false; PrintPreview = false; }
     }
-    public class ColumnViewOptionsLayout : OptionsLayoutGrid { }
-    public class ColumnViewOptionsMenu { public bool EnableColumnMenu { get; set; } = true; public bool EnableFooterMenu { get; set; } = true; public bool EnableGroupPanelMenu { get; set; } = true; public bool ShowConditionalFormattingItem { get; set; } public bool ShowAutoFilterRowItem { get; set; } = true; public bool ShowGroupSortSummaryItems { get; set; } = true; public bool ShowDateTimeGroupIntervalItems { get; set; } = true; public bool ShowAddNewSummaryItem2 { get; set; } public DefaultBoolean ShowAddNewSummaryItem { get; set; } public bool ShowGroupSummaryEditorItem { get; set; } public bool ShowSplitItem { get; set; } public bool ShowFooterItem { get; set; } public bool ShowSummaryItemMode2 { get; set; } }
-    public class ColumnViewOptionsHint { public bool ShowCellHints { get; set; } = true; public bool ShowColumnHeaderHints { get; set; } = true; public bool ShowFooterHints { get; set; } = true; }
-    public class ColumnViewOptionsNavigation { public bool AutoFocusNewRow { get; set; } public bool AutoMoveRowFocus { get; set; } = true; public bool EnterMoveNextColumn { get; set; } public bool UseTabKey { get; set; } = true; public bool UseOfficePageNavigation { get; set; } = true; }
-    public class ColumnViewOptionsDetail { public bool EnableMasterViewMode { get; set; } = true; public bool ShowDetailTabs { get; set; } = true; public bool AllowZoomDetail { get; set; } = true; public bool AllowExpandEmptyDetails { get; set; } public bool SmartDetailExpand { get; set; } = true; public Grid.DetailMode DetailMode { get; set; } public bool ShowEmbeddedDetailIndent { get; set; } public bool AllowOnlyOneMasterRowExpanded { get; set; } }
-    public class ColumnViewOptionsCustomization { public bool AllowFilter { get; set; } = true; public bool AllowSort { get; set; } = true; public bool AllowGroup { get; set; } = true; public bool AllowColumnMoving { get; set; } = true; public bool AllowColumnResizing { get; set; } = true; public bool AllowQuickHideColumns { get; set; } = true; public bool AllowRowSizing { get; set; } public bool AllowChangeColumnParent { get; set; } public bool AllowBandMoving { get; set; } = true; public bool AllowBandResizing { get; set; } = true; public bool ShowBandsInCustomizationForm { get; set; } = true; public CustomizationFormStyle CustomizationFormStyle { get; set; } public bool AllowChangeBandParent { get; set; } public bool AllowMergedGrouping2 { get; set; } public DefaultBoolean AllowMergedGrouping { get; set; } public DefaultBoolean AllowSortAnimation { get; set; } }
+    public partial class ColumnViewOptionsLayout : OptionsLayoutGrid { }
+    public partial class ColumnViewOptionsMenu { public bool EnableColumnMenu { get; set; } = true; public bool EnableFooterMenu { get; set; } = true; public bool EnableGroupPanelMenu { get; set; } = true; public bool ShowConditionalFormattingItem { get; set; } public bool ShowAutoFilterRowItem { get; set; } = true; public bool ShowGroupSortSummaryItems { get; set; } = true; public bool ShowDateTimeGroupIntervalItems { get; set; } = true; public bool ShowAddNewSummaryItem2 { get; set; } public DefaultBoolean ShowAddNewSummaryItem { get; set; } public bool ShowGroupSummaryEditorItem { get; set; } public bool ShowSplitItem { get; set; } public bool ShowFooterItem { get; set; } public bool ShowSummaryItemMode2 { get; set; } }
+    public partial class ColumnViewOptionsHint { public bool ShowCellHints { get; set; } = true; public bool ShowColumnHeaderHints { get; set; } = true; public bool ShowFooterHints { get; set; } = true; }
+    public partial class ColumnViewOptionsNavigation { public bool AutoFocusNewRow { get; set; } public bool AutoMoveRowFocus { get; set; } = true; public bool EnterMoveNextColumn { get; set; } public bool UseTabKey { get; set; } = true; public bool UseOfficePageNavigation { get; set; } = true; }
+    public partial class ColumnViewOptionsDetail { public bool EnableMasterViewMode { get; set; } = true; public bool ShowDetailTabs { get; set; } = true; public bool AllowZoomDetail { get; set; } = true; public bool AllowExpandEmptyDetails { get; set; } public bool SmartDetailExpand { get; set; } = true; public Grid.DetailMode DetailMode { get; set; } public bool ShowEmbeddedDetailIndent { get; set; } public bool AllowOnlyOneMasterRowExpanded { get; set; } }
+    public partial class ColumnViewOptionsCustomization { public bool AllowFilter { get; set; } = true; public bool AllowSort { get; set; } = true; public bool AllowGroup { get; set; } = true; public bool AllowColumnMoving { get; set; } = true; public bool AllowColumnResizing { get; set; } = true; public bool AllowQuickHideColumns { get; set; } = true; public bool AllowRowSizing { get; set; } public bool AllowChangeColumnParent { get; set; } public bool AllowBandMoving { get; set; } = true; public bool AllowBandResizing { get; set; } = true; public bool ShowBandsInCustomizationForm { get; set; } = true; public CustomizationFormStyle CustomizationFormStyle { get; set; } public bool AllowChangeBandParent { get; set; } public bool AllowMergedGrouping2 { get; set; } public DefaultBoolean AllowMergedGrouping { get; set; } public DefaultBoolean AllowSortAnimation { get; set; } }
     public enum CustomizationFormStyle { Default, Simple, Excel2007 }
-    public class ColumnViewOptionsScrollAnnotations { public DefaultBoolean ShowFocusedRow { get; set; } public DefaultBoolean ShowSelectedRows { get; set; } public DefaultBoolean ShowErrors { get; set; } public DefaultBoolean ShowCustomAnnotations { get; set; } }
-    public class ColumnViewOptionsEditForm { }
-    public class ColumnViewOptionsImageLoad { }
+    public partial class ColumnViewOptionsScrollAnnotations { public DefaultBoolean ShowFocusedRow { get; set; } public DefaultBoolean ShowSelectedRows { get; set; } public DefaultBoolean ShowErrors { get; set; } public DefaultBoolean ShowCustomAnnotations { get; set; } }
+    public partial class ColumnViewOptionsEditForm { }
+    public partial class ColumnViewOptionsImageLoad { }
 
-    public class RowObjectEventArgs : EventArgs { public RowObjectEventArgs(int rowHandle, object row) { RowHandle = rowHandle; Row = row; } public int RowHandle { get; } public object Row { get; } }
+    public partial class RowObjectEventArgs : EventArgs { public RowObjectEventArgs(int rowHandle, object row) { RowHandle = rowHandle; Row = row; } public int RowHandle { get; } public object Row { get; } }
     public delegate void RowObjectEventHandler(object sender, RowObjectEventArgs e);
-    public class FocusedRowChangedEventArgs : EventArgs
+    public partial class FocusedRowChangedEventArgs : EventArgs
     {
         public FocusedRowChangedEventArgs(int prevFocusedRowHandle, int focusedRowHandle) { PrevFocusedRowHandle = prevFocusedRowHandle; FocusedRowHandle = focusedRowHandle; }
         public int PrevFocusedRowHandle { get; }
         public int FocusedRowHandle { get; }
     }
     public delegate void FocusedRowChangedEventHandler(object sender, FocusedRowChangedEventArgs e);
-    public class FocusedRowObjectChangedEventArgs : EventArgs { public FocusedRowObjectChangedEventArgs(int handle, object row) { FocusedRowHandle = handle; Row = row; } public int FocusedRowHandle { get; } public object Row { get; } }
+    public partial class FocusedRowObjectChangedEventArgs : EventArgs { public FocusedRowObjectChangedEventArgs(int handle, object row) { FocusedRowHandle = handle; Row = row; } public int FocusedRowHandle { get; } public object Row { get; } }
     public delegate void FocusedRowObjectChangedEventHandler(object sender, FocusedRowObjectChangedEventArgs e);
-    public class FocusedColumnChangedEventArgs : EventArgs { public FocusedColumnChangedEventArgs(GridColumn prev, GridColumn focused) { PrevFocusedColumn = prev; FocusedColumn = focused; } public GridColumn PrevFocusedColumn { get; } public GridColumn FocusedColumn { get; } }
+    public partial class FocusedColumnChangedEventArgs : EventArgs { public FocusedColumnChangedEventArgs(GridColumn prev, GridColumn focused) { PrevFocusedColumn = prev; FocusedColumn = focused; } public GridColumn PrevFocusedColumn { get; } public GridColumn FocusedColumn { get; } }
     public delegate void FocusedColumnChangedEventHandler(object sender, FocusedColumnChangedEventArgs e);
-    public class CellValueChangedEventArgs : EventArgs { public CellValueChangedEventArgs(int rowHandle, GridColumn column, object value) { RowHandle = rowHandle; Column = column; Value = value; } public int RowHandle { get; } public GridColumn Column { get; } public object Value { get; } }
+    public partial class CellValueChangedEventArgs : EventArgs { public CellValueChangedEventArgs(int rowHandle, GridColumn column, object value) { RowHandle = rowHandle; Column = column; Value = value; } public int RowHandle { get; } public GridColumn Column { get; } public object Value { get; } }
     public delegate void CellValueChangedEventHandler(object sender, CellValueChangedEventArgs e);
-    public class ColumnEventArgs : EventArgs { public ColumnEventArgs(GridColumn column) { Column = column; } public GridColumn Column { get; } }
+    public partial class ColumnEventArgs : EventArgs { public ColumnEventArgs(GridColumn column) { Column = column; } public GridColumn Column { get; } }
     public delegate void ColumnEventHandler(object sender, ColumnEventArgs e);
-    public class CustomColumnDisplayTextEventArgs : EventArgs
+    public partial class CustomColumnDisplayTextEventArgs : EventArgs
     {
         public CustomColumnDisplayTextEventArgs(int listSourceRowIndex, GridColumn column, object value, string displayText) { ListSourceRowIndex = listSourceRowIndex; Column = column; Value = value; DisplayText = displayText; }
         public int ListSourceRowIndex { get; }
@@ -233,7 +233,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public int GroupRowHandle => 0;
     }
     public delegate void CustomColumnDisplayTextEventHandler(object sender, CustomColumnDisplayTextEventArgs e);
-    public class CustomColumnDataEventArgs : EventArgs
+    public partial class CustomColumnDataEventArgs : EventArgs
     {
         public CustomColumnDataEventArgs(GridColumn column, int listSourceRowIndex, object row, bool isGetData) { Column = column; ListSourceRowIndex = listSourceRowIndex; Row = row; IsGetData = isGetData; }
         public GridColumn Column { get; }
@@ -244,7 +244,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public object Value { get; set; }
     }
     public delegate void CustomColumnDataEventHandler(object sender, CustomColumnDataEventArgs e);
-    public class RowCellCustomDrawEventArgs : EventArgs
+    public partial class RowCellCustomDrawEventArgs : EventArgs
     {
         public RowCellCustomDrawEventArgs(GraphicsCache cache, Rectangle bounds, AppearanceObject appearance, int rowHandle, GridColumn column, object cellValue, string displayText) { Cache = cache; Bounds = bounds; Appearance = appearance; RowHandle = rowHandle; Column = column; CellValue = cellValue; DisplayText = displayText; }
         public GraphicsCache Cache { get; }
@@ -260,27 +260,27 @@ namespace DevExpress.XtraGrid.Views.Base
         public void DefaultDraw() { }
     }
     public delegate void RowCellCustomDrawEventHandler(object sender, RowCellCustomDrawEventArgs e);
-    public class BaseContainerValidateEditorEventArgs : EventArgs { public BaseContainerValidateEditorEventArgs(object value) { Value = value; } public object Value { get; set; } public bool Valid { get; set; } = true; public string ErrorText { get; set; } }
+    public partial class BaseContainerValidateEditorEventArgs : EventArgs { public BaseContainerValidateEditorEventArgs(object value) { Value = value; } public object Value { get; set; } public bool Valid { get; set; } = true; public string ErrorText { get; set; } }
     public delegate void BaseContainerValidateEditorEventHandler(object sender, BaseContainerValidateEditorEventArgs e);
-    public class ValidateRowEventArgs : EventArgs { public ValidateRowEventArgs(int rowHandle, object row) { RowHandle = rowHandle; Row = row; } public int RowHandle { get; } public object Row { get; } public bool Valid { get; set; } = true; public string ErrorText { get; set; } }
+    public partial class ValidateRowEventArgs : EventArgs { public ValidateRowEventArgs(int rowHandle, object row) { RowHandle = rowHandle; Row = row; } public int RowHandle { get; } public object Row { get; } public bool Valid { get; set; } = true; public string ErrorText { get; set; } }
     public delegate void ValidateRowEventHandler(object sender, ValidateRowEventArgs e);
-    public class InvalidRowExceptionEventArgs : EventArgs { public InvalidRowExceptionEventArgs(string errorText, int rowHandle, object row) { ErrorText = errorText; RowHandle = rowHandle; Row = row; } public string ErrorText { get; set; } public int RowHandle { get; } public object Row { get; } public XtraEditors.ExceptionMode ExceptionMode { get; set; } public string WindowCaption { get; set; } public Exception Exception { get; set; } }
+    public partial class InvalidRowExceptionEventArgs : EventArgs { public InvalidRowExceptionEventArgs(string errorText, int rowHandle, object row) { ErrorText = errorText; RowHandle = rowHandle; Row = row; } public string ErrorText { get; set; } public int RowHandle { get; } public object Row { get; } public XtraEditors.ExceptionMode ExceptionMode { get; set; } public string WindowCaption { get; set; } public Exception Exception { get; set; } }
     public delegate void InvalidRowExceptionEventHandler(object sender, InvalidRowExceptionEventArgs e);
-    public class InitNewRowEventArgs : EventArgs { public InitNewRowEventArgs(int rowHandle) { RowHandle = rowHandle; } public int RowHandle { get; } }
+    public partial class InitNewRowEventArgs : EventArgs { public InitNewRowEventArgs(int rowHandle) { RowHandle = rowHandle; } public int RowHandle { get; } }
     public delegate void InitNewRowEventHandler(object sender, InitNewRowEventArgs e);
-    public class CustomRowFilterEventArgs : EventArgs { public CustomRowFilterEventArgs(int listSourceRow, bool visible) { ListSourceRow = listSourceRow; Visible = visible; } public int ListSourceRow { get; } public bool Visible { get; set; } public bool Handled { get; set; } }
+    public partial class CustomRowFilterEventArgs : EventArgs { public CustomRowFilterEventArgs(int listSourceRow, bool visible) { ListSourceRow = listSourceRow; Visible = visible; } public int ListSourceRow { get; } public bool Visible { get; set; } public bool Handled { get; set; } }
     public delegate void RowFilterEventHandler(object sender, CustomRowFilterEventArgs e);
-    public class CustomColumnSortEventArgs : EventArgs { public GridColumn Column { get; set; } public object Value1 { get; set; } public object Value2 { get; set; } public int Result { get; set; } public bool Handled { get; set; } public int ListSourceRowIndex1 { get; set; } public int ListSourceRowIndex2 { get; set; } public ColumnSortOrder SortOrder { get; set; } }
+    public partial class CustomColumnSortEventArgs : EventArgs { public GridColumn Column { get; set; } public object Value1 { get; set; } public object Value2 { get; set; } public int Result { get; set; } public bool Handled { get; set; } public int ListSourceRowIndex1 { get; set; } public int ListSourceRowIndex2 { get; set; } public ColumnSortOrder SortOrder { get; set; } }
     public delegate void CustomColumnSortEventHandler(object sender, CustomColumnSortEventArgs e);
-    public class ViewFocusEventArgs : EventArgs { }
-    public class ColumnFilterChangedEventArgs : EventArgs { }
-    public class FilterPopupListBoxEventArgs : EventArgs { public GridColumn Column { get; set; } public XtraEditors.Controls.ComboBoxItemCollection ComboBox2 { get; set; } }
-    public class SubstituteFilterEventArgs : EventArgs { public CriteriaOperator Filter { get; set; } }
-    public class CustomFilterDialogEventArgs : EventArgs { public GridColumn Column { get; set; } public bool Handled { get; set; } }
-    public class ShowingEditorEventArgs : CancelEventArgs { }
+    public partial class ViewFocusEventArgs : EventArgs { }
+    public partial class ColumnFilterChangedEventArgs : EventArgs { }
+    public partial class FilterPopupListBoxEventArgs : EventArgs { public GridColumn Column { get; set; } public XtraEditors.Controls.ComboBoxItemCollection ComboBox2 { get; set; } }
+    public partial class SubstituteFilterEventArgs : EventArgs { public CriteriaOperator Filter { get; set; } }
+    public partial class CustomFilterDialogEventArgs : EventArgs { public GridColumn Column { get; set; } public bool Handled { get; set; } }
+    public partial class ShowingEditorEventArgs : CancelEventArgs { }
 
     /// <summary>Base of the grid's views: keeps its options and raises the input events of the grid.</summary>
-    public class BaseView : Component, ISupportInitialize
+    public partial class BaseView : Component, ISupportInitialize
     {
         public BaseView() { }
         public GridControl GridControl { get; private set; }
@@ -384,7 +384,7 @@ namespace DevExpress.XtraGrid.Views.Base
     public enum DetailHeight2 { }
 
     /// <summary>A view with columns over the rows of the grid's data source.</summary>
-    public class ColumnView : BaseView
+    public partial class ColumnView : BaseView
     {
         public ColumnView() { Columns = new GridColumnCollection(this); SortInfo = new GridColumnSortInfoCollection { View = this }; }
         public ColumnView(GridControl grid) : this() { if (grid != null) SetGridControl(grid); }
@@ -752,9 +752,9 @@ namespace DevExpress.XtraGrid.Views.Base
             OnDataChanged();
         }
     }
-    public class RowAllowEventArgs : EventArgs { public RowAllowEventArgs(int rowHandle, bool allow) { RowHandle = rowHandle; Allow = allow; } public int RowHandle { get; } public bool Allow { get; set; } }
+    public partial class RowAllowEventArgs : EventArgs { public RowAllowEventArgs(int rowHandle, bool allow) { RowHandle = rowHandle; Allow = allow; } public int RowHandle { get; } public bool Allow { get; set; } }
     public delegate void RowAllowEventHandler(object sender, RowAllowEventArgs e);
-    public class ViewFilter
+    public partial class ViewFilter
     {
         readonly ColumnView view;
         public ViewFilter(ColumnView v) { view = v; }
@@ -769,10 +769,10 @@ namespace DevExpress.XtraGrid.Views.Base
         public void Remove(GridColumn column) { }
         public int Count => IsEmpty ? 0 : 1;
     }
-    public class BaseViewInfo { public Rectangle Bounds { get; set; } }
-    public class CustomDrawObjectEventArgs : EventArgs { public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public bool Handled { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public Utils.Drawing.ObjectInfoArgs Info { get; set; } public void DefaultDraw() { } }
-    public class RowObjectCustomDrawEventArgs : CustomDrawObjectEventArgs { public int RowHandle { get; set; } }
+    public partial class BaseViewInfo { public Rectangle Bounds { get; set; } }
+    public partial class CustomDrawObjectEventArgs : EventArgs { public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public bool Handled { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public Utils.Drawing.ObjectInfoArgs Info { get; set; } public void DefaultDraw() { } }
+    public partial class RowObjectCustomDrawEventArgs : CustomDrawObjectEventArgs { public int RowHandle { get; set; } }
 }
-namespace DevExpress.XtraGrid.Views.Base.Handler { public class BaseViewHandler { public BaseViewHandler(Base.BaseView v) { } } }
-namespace DevExpress.XtraGrid.Views.Base.ViewInfo { public class BaseViewInfo : Base.BaseViewInfo { } }
+namespace DevExpress.XtraGrid.Views.Base.Handler { public partial class BaseViewHandler { public BaseViewHandler(Base.BaseView v) { } } }
+namespace DevExpress.XtraGrid.Views.Base.ViewInfo { public partial class BaseViewInfo : Base.BaseViewInfo { } }
 namespace DevExpress.Data.Filtering { public enum FilterEditorViewMode2 { Visual, Text, VisualAndText, TextAndVisual } }

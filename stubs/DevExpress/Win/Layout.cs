@@ -31,7 +31,7 @@ namespace DevExpress.XtraLayout.Utils
         public int Height => Top + Bottom;
         public static Padding Empty => new Padding(0);
     }
-    public class LayoutGroupItemCollection2 { }
+    public partial class LayoutGroupItemCollection2 { }
 }
 namespace DevExpress.XtraLayout
 {
@@ -44,25 +44,25 @@ namespace DevExpress.XtraLayout
     public enum FlowDirection2 { }
     public interface ILayoutControlOwner { }
     public interface ILayoutControl { }
-    public class OptionsItemText { public int TextToControlDistance { get; set; } = 5; public TextAlignModeGroup TextAlignMode { get; set; } public bool AllowHtmlString2 { get; set; } public AutoAlignMode AutoAlignMode2 { get; set; } public TextAlignModeItem TextAlignModeItem2 { get; set; } }
-    public class OptionsFocus { public bool AllowFocusGroups { get; set; } = true; public bool AllowFocusTabbedGroups { get; set; } = true; public bool AllowFocusControlOnLabelClick { get; set; } public bool AllowFocusReadonlyEditors { get; set; } = true; public bool ActivateSelectedControlOnGotFocus { get; set; } = true; public bool EnableAutoTabOrder { get; set; } = true; public bool MoveFocusDirection2 { get; set; } public MoveFocusDirection MoveFocusDirection { get; set; } public bool MoveFocusRightToLeft { get; set; } public bool AllowFocusControlOnActivatedTabPage { get; set; } }
+    public partial class OptionsItemText { public int TextToControlDistance { get; set; } = 5; public TextAlignModeGroup TextAlignMode { get; set; } public bool AllowHtmlString2 { get; set; } public AutoAlignMode AutoAlignMode2 { get; set; } public TextAlignModeItem TextAlignModeItem2 { get; set; } }
+    public partial class OptionsFocus { public bool AllowFocusGroups { get; set; } = true; public bool AllowFocusTabbedGroups { get; set; } = true; public bool AllowFocusControlOnLabelClick { get; set; } public bool AllowFocusReadonlyEditors { get; set; } = true; public bool ActivateSelectedControlOnGotFocus { get; set; } = true; public bool EnableAutoTabOrder { get; set; } = true; public bool MoveFocusDirection2 { get; set; } public MoveFocusDirection MoveFocusDirection { get; set; } public bool MoveFocusRightToLeft { get; set; } public bool AllowFocusControlOnActivatedTabPage { get; set; } }
     public enum MoveFocusDirection { AcrossThenDown, DownThenAcross }
-    public class OptionsView { public bool UseSkinIndents { get; set; } = true; public bool EnableIndentsInGroupsWithoutBorders2 { get; set; } public DefaultBoolean EnableIndentsInGroupsWithoutBorders { get; set; } public bool DrawItemBorders { get; set; } public bool AllowItemSkinning { get; set; } = true; public bool HighlightFocusedItem { get; set; } public bool ShareLookAndFeelWithChildren { get; set; } = true; public bool AutoSizeInLayoutControl2 { get; set; } public bool AllowHotTrack { get; set; } public bool UseDefaultDragAndDropRendering { get; set; } = true; public bool IsReadOnly2 { get; set; } public DefaultBoolean IsReadOnly { get; set; } public bool AlwaysScrollActiveControlIntoView { get; set; } = true; public bool EnableTransparentBackColor { get; set; } = true; public bool ControlDefaultMaxSizeCalcMode2 { get; set; } public bool AllowExpandAnimation2 { get; set; } public DefaultBoolean AllowExpandAnimation { get; set; } public bool FitControlsToDisplayAreaHeight { get; set; } public bool FitControlsToDisplayAreaWidth { get; set; } public bool GroupStyle2 { get; set; } public GroupStyle GroupStyle { get; set; } public bool AllowScaleControlsToDisplayArea { get; set; } public bool PaddingSpacingMode2 { get; set; } public bool ItemBorderColor2 { get; set; } }
+    public partial class OptionsView { public bool UseSkinIndents { get; set; } = true; public bool EnableIndentsInGroupsWithoutBorders2 { get; set; } public DefaultBoolean EnableIndentsInGroupsWithoutBorders { get; set; } public bool DrawItemBorders { get; set; } public bool AllowItemSkinning { get; set; } = true; public bool HighlightFocusedItem { get; set; } public bool ShareLookAndFeelWithChildren { get; set; } = true; public bool AutoSizeInLayoutControl2 { get; set; } public bool AllowHotTrack { get; set; } public bool UseDefaultDragAndDropRendering { get; set; } = true; public bool IsReadOnly2 { get; set; } public DefaultBoolean IsReadOnly { get; set; } public bool AlwaysScrollActiveControlIntoView { get; set; } = true; public bool EnableTransparentBackColor { get; set; } = true; public bool ControlDefaultMaxSizeCalcMode2 { get; set; } public bool AllowExpandAnimation2 { get; set; } public DefaultBoolean AllowExpandAnimation { get; set; } public bool FitControlsToDisplayAreaHeight { get; set; } public bool FitControlsToDisplayAreaWidth { get; set; } public bool GroupStyle2 { get; set; } public GroupStyle GroupStyle { get; set; } public bool AllowScaleControlsToDisplayArea { get; set; } public bool PaddingSpacingMode2 { get; set; } public bool ItemBorderColor2 { get; set; } }
     public enum GroupStyle { Inherited, Light, Title, Card, Group }
-    public class OptionsCustomizationForm { public Rectangle DesignTimeCustomizationFormPositionAndSize { get; set; } public bool ShowPropertyGrid { get; set; } public bool ShowLoadButton { get; set; } = true; public bool ShowSaveButton { get; set; } = true; public bool ShowUndoButton { get; set; } = true; public bool ShowRedoButton { get; set; } = true; public bool EnableUndoManager { get; set; } = true; public bool AllowHandleDeleteKey { get; set; } public bool ShowLayoutTreeView { get; set; } = true; public bool QuickModeInitDelay2 { get; set; } public bool DefaultPage2 { get; set; } public bool AllowUndoManager2 { get; set; } }
-    public class OptionsToolTip { public string ToolTip { get; set; } public string ToolTipTitle { get; set; } public ToolTipIconType ToolTipIconType { get; set; } public Locations IconToolTipLocation2 { get; set; } public bool EnableIconToolTip { get; set; } public string IconToolTip { get; set; } public SuperToolTip SuperTip { get; set; } public bool AllowHtmlString2 { get; set; } public DefaultBoolean AllowHtmlString { get; set; } public bool ImmediateToolTip { get; set; } }
-    public class OptionsTableLayoutGroup { public ColumnDefinitions ColumnDefinitions { get; } = new ColumnDefinitions(); public RowDefinitions RowDefinitions { get; } = new RowDefinitions(); }
-    public class ColumnDefinition { public ColumnDefinition() { } public ColumnDefinition(double w, SizeType t) { Width = w; SizeType = t; } public double Width { get; set; } public SizeType SizeType { get; set; } }
-    public class RowDefinition { public RowDefinition() { } public RowDefinition(double h, SizeType t) { Height = h; SizeType = t; } public double Height { get; set; } public SizeType SizeType { get; set; } }
-    public class ColumnDefinitions : List<ColumnDefinition> { public void AddRange(ColumnDefinition[] c) => base.AddRange(c); }
-    public class RowDefinitions : List<RowDefinition> { public void AddRange(RowDefinition[] r) => base.AddRange(r); }
-    public class OptionsTableLayoutItem { public int ColumnIndex { get; set; } public int RowIndex { get; set; } public int ColumnSpan { get; set; } = 1; public int RowSpan { get; set; } = 1; }
-    public class OptionsPrintItem { public bool AllowPrint { get; set; } = true; }
-    public class BaseLayoutItemImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public int ImageIndex { get; set; } = -1; public Size SvgImageSize { get; set; } }
-    public class BaseLayoutItemAppearance : BaseAppearanceCollection { public AppearanceObject ItemCaption => Get("ItemCaption"); public AppearanceObject ItemCaptionDisabled => Get("ItemCaptionDisabled"); public AppearanceObject DisabledLayoutItem => Get("DisabledLayoutItem"); public AppearanceObject DisabledLayoutGroupCaption => Get("DisabledLayoutGroupCaption"); public AppearanceObject Control => Get("Control"); public AppearanceObject ControlDisabled => Get("ControlDisabled"); public AppearanceObject ControlFocused => Get("ControlFocused"); public AppearanceObject ControlReadOnly => Get("ControlReadOnly"); public AppearanceObject ControlDropDown => Get("ControlDropDown"); public AppearanceObject ControlDropDownHeader => Get("ControlDropDownHeader"); public AppearanceObject GroupCaption => Get("GroupCaption"); public AppearanceObject ItemCaptionHovered2 => Get("ItemCaptionHovered"); public AppearanceObject TabbedGroup2 => Get("TabbedGroup"); }
+    public partial class OptionsCustomizationForm { public Rectangle DesignTimeCustomizationFormPositionAndSize { get; set; } public bool ShowPropertyGrid { get; set; } public bool ShowLoadButton { get; set; } = true; public bool ShowSaveButton { get; set; } = true; public bool ShowUndoButton { get; set; } = true; public bool ShowRedoButton { get; set; } = true; public bool EnableUndoManager { get; set; } = true; public bool AllowHandleDeleteKey { get; set; } public bool ShowLayoutTreeView { get; set; } = true; public bool QuickModeInitDelay2 { get; set; } public bool DefaultPage2 { get; set; } public bool AllowUndoManager2 { get; set; } }
+    public partial class OptionsToolTip { public string ToolTip { get; set; } public string ToolTipTitle { get; set; } public ToolTipIconType ToolTipIconType { get; set; } public Locations IconToolTipLocation2 { get; set; } public bool EnableIconToolTip { get; set; } public string IconToolTip { get; set; } public SuperToolTip SuperTip { get; set; } public bool AllowHtmlString2 { get; set; } public DefaultBoolean AllowHtmlString { get; set; } public bool ImmediateToolTip { get; set; } }
+    public partial class OptionsTableLayoutGroup { public ColumnDefinitions ColumnDefinitions { get; } = new ColumnDefinitions(); public RowDefinitions RowDefinitions { get; } = new RowDefinitions(); }
+    public partial class ColumnDefinition { public ColumnDefinition() { } public ColumnDefinition(double w, SizeType t) { Width = w; SizeType = t; } public double Width { get; set; } public SizeType SizeType { get; set; } }
+    public partial class RowDefinition { public RowDefinition() { } public RowDefinition(double h, SizeType t) { Height = h; SizeType = t; } public double Height { get; set; } public SizeType SizeType { get; set; } }
+    public partial class ColumnDefinitions : List<ColumnDefinition> { public void AddRange(ColumnDefinition[] c) => base.AddRange(c); }
+    public partial class RowDefinitions : List<RowDefinition> { public void AddRange(RowDefinition[] r) => base.AddRange(r); }
+    public partial class OptionsTableLayoutItem { public int ColumnIndex { get; set; } public int RowIndex { get; set; } public int ColumnSpan { get; set; } = 1; public int RowSpan { get; set; } = 1; }
+    public partial class OptionsPrintItem { public bool AllowPrint { get; set; } = true; }
+    public partial class BaseLayoutItemImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public int ImageIndex { get; set; } = -1; public Size SvgImageSize { get; set; } }
+    public partial class BaseLayoutItemAppearance : BaseAppearanceCollection { public AppearanceObject ItemCaption => Get("ItemCaption"); public AppearanceObject ItemCaptionDisabled => Get("ItemCaptionDisabled"); public AppearanceObject DisabledLayoutItem => Get("DisabledLayoutItem"); public AppearanceObject DisabledLayoutGroupCaption => Get("DisabledLayoutGroupCaption"); public AppearanceObject Control => Get("Control"); public AppearanceObject ControlDisabled => Get("ControlDisabled"); public AppearanceObject ControlFocused => Get("ControlFocused"); public AppearanceObject ControlReadOnly => Get("ControlReadOnly"); public AppearanceObject ControlDropDown => Get("ControlDropDown"); public AppearanceObject ControlDropDownHeader => Get("ControlDropDownHeader"); public AppearanceObject GroupCaption => Get("GroupCaption"); public AppearanceObject ItemCaptionHovered2 => Get("ItemCaptionHovered"); public AppearanceObject TabbedGroup2 => Get("TabbedGroup"); }
 
     /// <summary>An element of the layout tree.</summary>
-    public class BaseLayoutItem : Component
+    public partial class BaseLayoutItem : Component
     {
         LayoutVisibility visibility; string text = "";
         public BaseLayoutItem() { }
@@ -137,10 +137,10 @@ namespace DevExpress.XtraLayout
         public override string ToString() => Name;
     }
     public enum ImageAlignment2 { }
-    public class LayoutItemContainer : BaseLayoutItem { }
-    public class LayoutItem : LayoutItemContainer { }
+    public partial class LayoutItemContainer : BaseLayoutItem { }
+    public partial class LayoutItem : LayoutItemContainer { }
     /// <summary>An item that shows one control (and its caption).</summary>
-    public class LayoutControlItem : LayoutItem
+    public partial class LayoutControlItem : LayoutItem
     {
         Control control;
         public LayoutControlItem() { }
@@ -158,19 +158,19 @@ namespace DevExpress.XtraLayout
         public string HighlightFocusedItem2 { get; set; }
         internal Label label;
     }
-    public class EmptySpaceItem : BaseLayoutItem
+    public partial class EmptySpaceItem : BaseLayoutItem
     {
         public EmptySpaceItem() { TextVisible = false; }
         public EmptySpaceItem(LayoutGroup parent) : this() { (parent as LayoutControlGroup)?.AddItem(this); }
     }
-    public class SimpleLabelItem : EmptySpaceItem
+    public partial class SimpleLabelItem : EmptySpaceItem
     {
         public SimpleLabelItem() { TextVisible = true; }
         public SimpleLabelItem(LayoutGroup parent) : base(parent) { TextVisible = true; }
         internal Label label;
     }
-    public class SimpleSeparator : EmptySpaceItem { public SimpleSeparator() { } public SimpleSeparator(LayoutGroup parent) : base(parent) { } }
-    public class SplitterItem : EmptySpaceItem
+    public partial class SimpleSeparator : EmptySpaceItem { public SimpleSeparator() { } public SimpleSeparator(LayoutGroup parent) : base(parent) { } }
+    public partial class SplitterItem : EmptySpaceItem
     {
         public SplitterItem() { }
         public SplitterItem(LayoutGroup parent) : base(parent) { }
@@ -185,7 +185,7 @@ namespace DevExpress.XtraLayout
     }
     public enum SplitterItemFixedStyles { None, LeftTop, RightBottom }
     /// <summary>A group of items.</summary>
-    public class LayoutGroup : BaseLayoutItem
+    public partial class LayoutGroup : BaseLayoutItem
     {
         public LayoutGroup() { Items = new LayoutGroupItemCollection(this); }
         public LayoutGroup(LayoutGroup parent) : this() { (parent as LayoutControlGroup)?.AddItem(this); }
@@ -235,15 +235,15 @@ namespace DevExpress.XtraLayout
         public void SetColumnSpan(int span) { }
         public void BestFit() { }
     }
-    public class LayoutGroupAppearanceTabPage { public AppearanceObject Header { get; } = new AppearanceObject(); public AppearanceObject HeaderActive { get; } = new AppearanceObject(); public AppearanceObject PageClient { get; } = new AppearanceObject(); }
-    public class LayoutControlGroup : LayoutGroup
+    public partial class LayoutGroupAppearanceTabPage { public AppearanceObject Header { get; } = new AppearanceObject(); public AppearanceObject HeaderActive { get; } = new AppearanceObject(); public AppearanceObject PageClient { get; } = new AppearanceObject(); }
+    public partial class LayoutControlGroup : LayoutGroup
     {
         public LayoutControlGroup() { }
         public LayoutControlGroup(LayoutGroup parent) : base(parent) { }
         public LayoutControlGroup(LayoutControl owner) { Owner = owner; }
         public new LayoutControl Owner { get => base.Owner; set => base.Owner = value; }
     }
-    public class LayoutGroupItemCollection : IEnumerable<BaseLayoutItem>, IEnumerable
+    public partial class LayoutGroupItemCollection : IEnumerable<BaseLayoutItem>, IEnumerable
     {
         readonly List<BaseLayoutItem> list = new List<BaseLayoutItem>();
         readonly LayoutGroup owner;
@@ -269,7 +269,7 @@ namespace DevExpress.XtraLayout
         public IEnumerator<BaseLayoutItem> GetEnumerator() => list.ToList().GetEnumerator();
         IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }
-    public class TabbedGroupPageCollection : IEnumerable<LayoutGroup>, IEnumerable
+    public partial class TabbedGroupPageCollection : IEnumerable<LayoutGroup>, IEnumerable
     {
         readonly List<LayoutGroup> list = new List<LayoutGroup>();
         readonly TabbedGroup owner;
@@ -286,12 +286,12 @@ namespace DevExpress.XtraLayout
         public IEnumerator<LayoutGroup> GetEnumerator() => list.ToList().GetEnumerator();
         IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }
-    public class LayoutTabPageChangedEventArgs : EventArgs { public LayoutTabPageChangedEventArgs(LayoutGroup prevPage, LayoutGroup page) { PrevPage = prevPage; Page = page; } public LayoutGroup PrevPage { get; } public LayoutGroup Page { get; } }
+    public partial class LayoutTabPageChangedEventArgs : EventArgs { public LayoutTabPageChangedEventArgs(LayoutGroup prevPage, LayoutGroup page) { PrevPage = prevPage; Page = page; } public LayoutGroup PrevPage { get; } public LayoutGroup Page { get; } }
     public delegate void LayoutTabPageChangedEventHandler(object sender, LayoutTabPageChangedEventArgs e);
-    public class LayoutTabPageChangingEventArgs : LayoutTabPageChangedEventArgs { public LayoutTabPageChangingEventArgs(LayoutGroup prevPage, LayoutGroup page) : base(prevPage, page) { } public bool Cancel { get; set; } }
+    public partial class LayoutTabPageChangingEventArgs : LayoutTabPageChangedEventArgs { public LayoutTabPageChangingEventArgs(LayoutGroup prevPage, LayoutGroup page) : base(prevPage, page) { } public bool Cancel { get; set; } }
     public delegate void LayoutTabPageChangingEventHandler(object sender, LayoutTabPageChangingEventArgs e);
     /// <summary>A group whose pages are shown one at a time under a tab header.</summary>
-    public class TabbedGroup : BaseLayoutItem
+    public partial class TabbedGroup : BaseLayoutItem
     {
         public TabbedGroup() { TabPages = new TabbedGroupPageCollection(this); }
         public TabbedGroup(LayoutGroup parent) : this() { (parent as LayoutControlGroup)?.AddItem(this); }
@@ -318,12 +318,12 @@ namespace DevExpress.XtraLayout
         public void RemoveTabPage(LayoutGroup g) => TabPages.Remove(g);
         internal TabControl header;
     }
-    public class TabbedControlGroup : TabbedGroup
+    public partial class TabbedControlGroup : TabbedGroup
     {
         public TabbedControlGroup() { }
         public TabbedControlGroup(LayoutGroup parent) : base(parent) { }
     }
-    public class LayoutControlImplementor
+    public partial class LayoutControlImplementor
     {
         public LayoutControlImplementor(ILayoutControlOwner owner) { Owner = owner; }
         public ILayoutControlOwner Owner { get; }
@@ -333,13 +333,13 @@ namespace DevExpress.XtraLayout
         public virtual SplitterItem CreateSplitterItem(LayoutGroup parent) => new SplitterItem(parent);
         public virtual EmptySpaceItem CreateEmptySpaceItem(LayoutGroup parent) => new EmptySpaceItem(parent);
     }
-    public class PopupMenuShowingEventArgs : EventArgs { public PopupMenuShowingEventArgs(DevExpress.Utils.Menu.DXPopupMenu menu, BaseLayoutItem item) { Menu = menu; HitInfo = new LayoutHitInfo { Item = item }; } public DevExpress.Utils.Menu.DXPopupMenu Menu { get; set; } public LayoutHitInfo HitInfo { get; } public bool Allow { get; set; } = true; public Point Point { get; set; } }
+    public partial class PopupMenuShowingEventArgs : EventArgs { public PopupMenuShowingEventArgs(DevExpress.Utils.Menu.DXPopupMenu menu, BaseLayoutItem item) { Menu = menu; HitInfo = new LayoutHitInfo { Item = item }; } public DevExpress.Utils.Menu.DXPopupMenu Menu { get; set; } public LayoutHitInfo HitInfo { get; } public bool Allow { get; set; } = true; public Point Point { get; set; } }
     public delegate void PopupMenuShowingEventHandler(object sender, PopupMenuShowingEventArgs e);
-    public class LayoutHitInfo { public BaseLayoutItem Item { get; set; } public bool IsGroup => Item is LayoutGroup; }
-    public class LayoutSerializationOptions { public bool RestoreLayoutItemText { get; set; } = true; public bool RestoreTextToControlDistance { get; set; } = true; public bool RestoreAppearanceItemCaption { get; set; } public bool RestoreGroupPadding { get; set; } public bool RestoreGroupSpacing { get; set; } public bool RestoreLayoutItemPadding { get; set; } public bool RestoreLayoutItemSpacing { get; set; } public bool RestoreRootGroupPadding { get; set; } public bool RestoreRootGroupSpacing { get; set; } public bool RestoreTabbedGroupPadding { get; set; } public bool RestoreTabbedGroupSpacing { get; set; } public bool RestoreAppearanceGroup { get; set; } public bool RestoreAppearanceTabPage { get; set; } public bool RestoreTextAlignMode2 { get; set; } }
-    public class HiddenItemsCollection : List<BaseLayoutItem> { public void AddRange(BaseLayoutItem[] items) => base.AddRange(items); }
+    public partial class LayoutHitInfo { public BaseLayoutItem Item { get; set; } public bool IsGroup => Item is LayoutGroup; }
+    public partial class LayoutSerializationOptions { public bool RestoreLayoutItemText { get; set; } = true; public bool RestoreTextToControlDistance { get; set; } = true; public bool RestoreAppearanceItemCaption { get; set; } public bool RestoreGroupPadding { get; set; } public bool RestoreGroupSpacing { get; set; } public bool RestoreLayoutItemPadding { get; set; } public bool RestoreLayoutItemSpacing { get; set; } public bool RestoreRootGroupPadding { get; set; } public bool RestoreRootGroupSpacing { get; set; } public bool RestoreTabbedGroupPadding { get; set; } public bool RestoreTabbedGroupSpacing { get; set; } public bool RestoreAppearanceGroup { get; set; } public bool RestoreAppearanceTabPage { get; set; } public bool RestoreTextAlignMode2 { get; set; } }
+    public partial class HiddenItemsCollection : List<BaseLayoutItem> { public void AddRange(BaseLayoutItem[] items) => base.AddRange(items); }
     /// <summary>The layout control: a container whose controls are the items' controls.</summary>
-    public class LayoutControl : ContainerControl, ILayoutControlOwner, ILayoutControl, ISupportInitialize
+    public partial class LayoutControl : ContainerControl, ILayoutControlOwner, ILayoutControl, ISupportInitialize
     {
         LayoutControlGroup root;
         LayoutControlImplementor implementor;
@@ -508,7 +508,7 @@ namespace DevExpress.XtraLayout
             h.BringToFront();
         }
     }
-    public class OptionsPrintBase { public bool AllowFitToPage { get; set; } = true; public bool OldPrinting { get; set; } }
-    public class DataLayoutControl : LayoutControl { public object DataSource { get; set; } public bool AutoRetrieveFields { get; set; } public void RetrieveFields() { } }
+    public partial class OptionsPrintBase { public bool AllowFitToPage { get; set; } = true; public bool OldPrinting { get; set; } }
+    public partial class DataLayoutControl : LayoutControl { public object DataSource { get; set; } public bool AutoRetrieveFields { get; set; } public void RetrieveFields() { } }
 }
-namespace DevExpress.XtraLayout.Customization { public class CustomizationForm : Form { } }
+namespace DevExpress.XtraLayout.Customization { public partial class CustomizationForm : Form { } }

@@ -14,40 +14,40 @@ using DevExpress.Utils;
 
 namespace DevExpress.XtraEditors.Drawing
 {
-    public class ControlGraphicsInfoArgs : Utils.Drawing.GraphicsInfoArgs
+    public partial class ControlGraphicsInfoArgs : Utils.Drawing.GraphicsInfoArgs
     {
         public ControlGraphicsInfoArgs() { }
         public ControlGraphicsInfoArgs(ViewInfo.BaseControlViewInfo viewInfo, GraphicsCache cache, Rectangle bounds) { ViewInfo = viewInfo; Cache = cache; Bounds = bounds; }
         public ViewInfo.BaseControlViewInfo ViewInfo { get; set; }
     }
-    public class BaseControlPainter { public virtual void Draw(ControlGraphicsInfoArgs info) { DrawContent(info); } protected virtual void DrawContent(ControlGraphicsInfoArgs info) { } }
-    public class BaseButtonPainter : BaseControlPainter { }
-    public class TextEditPainter : BaseControlPainter { }
-    public class ButtonEditPainter : TextEditPainter { }
-    public class ImageComboBoxEditPainter : ButtonEditPainter { }
-    public class EditorButtonObjectInfoArgs : Utils.Drawing.StyleObjectInfoArgs { public Controls.EditorButton Button { get; set; } }
-    public class GridFilterButtonInfoArgs : Utils.Drawing.StyleObjectInfoArgs { }
+    public partial class BaseControlPainter { public virtual void Draw(ControlGraphicsInfoArgs info) { DrawContent(info); } protected virtual void DrawContent(ControlGraphicsInfoArgs info) { } }
+    public partial class BaseButtonPainter : BaseControlPainter { }
+    public partial class TextEditPainter : BaseControlPainter { }
+    public partial class ButtonEditPainter : TextEditPainter { }
+    public partial class ImageComboBoxEditPainter : ButtonEditPainter { }
+    public partial class EditorButtonObjectInfoArgs : Utils.Drawing.StyleObjectInfoArgs { public Controls.EditorButton Button { get; set; } }
+    public partial class GridFilterButtonInfoArgs : Utils.Drawing.StyleObjectInfoArgs { }
 }
 namespace DevExpress.XtraEditors.ViewInfo
 {
-    public class BaseControlViewInfo { public Rectangle Bounds { get; set; } public Rectangle ClientRect { get; set; } public AppearanceObject PaintAppearance { get; } = new AppearanceObject(); public Utils.Drawing.ObjectState State { get; set; } }
-    public class BaseStyleControlViewInfo : BaseControlViewInfo { }
-    public class BaseEditViewInfo : BaseControlViewInfo { public object EditValue { get; set; } public string DisplayText { get; set; } public Repository.RepositoryItem Item { get; set; } }
-    public class TextEditViewInfo : BaseEditViewInfo { public Rectangle MaskBoxRect { get; set; } }
-    public class ButtonEditViewInfo : TextEditViewInfo { public List<Drawing.EditorButtonObjectInfoArgs> RightButtons { get; } = new List<Drawing.EditorButtonObjectInfoArgs>(); public List<Drawing.EditorButtonObjectInfoArgs> LeftButtons { get; } = new List<Drawing.EditorButtonObjectInfoArgs>(); }
-    public class CalcEditViewInfo : ButtonEditViewInfo { }
-    public class ImageComboBoxEditViewInfo : ButtonEditViewInfo { public int ImageIndex { get; set; } }
-    public class SimpleButtonViewInfo : BaseStyleControlViewInfo { public Utils.Drawing.StyleObjectInfoArgs ButtonInfo { get; } = new Utils.Drawing.StyleObjectInfoArgs(); }
+    public partial class BaseControlViewInfo { public Rectangle Bounds { get; set; } public Rectangle ClientRect { get; set; } public AppearanceObject PaintAppearance { get; } = new AppearanceObject(); public Utils.Drawing.ObjectState State { get; set; } }
+    public partial class BaseStyleControlViewInfo : BaseControlViewInfo { }
+    public partial class BaseEditViewInfo : BaseControlViewInfo { public object EditValue { get; set; } public string DisplayText { get; set; } public Repository.RepositoryItem Item { get; set; } }
+    public partial class TextEditViewInfo : BaseEditViewInfo { public Rectangle MaskBoxRect { get; set; } }
+    public partial class ButtonEditViewInfo : TextEditViewInfo { public List<Drawing.EditorButtonObjectInfoArgs> RightButtons { get; } = new List<Drawing.EditorButtonObjectInfoArgs>(); public List<Drawing.EditorButtonObjectInfoArgs> LeftButtons { get; } = new List<Drawing.EditorButtonObjectInfoArgs>(); }
+    public partial class CalcEditViewInfo : ButtonEditViewInfo { }
+    public partial class ImageComboBoxEditViewInfo : ButtonEditViewInfo { public int ImageIndex { get; set; } }
+    public partial class SimpleButtonViewInfo : BaseStyleControlViewInfo { public Utils.Drawing.StyleObjectInfoArgs ButtonInfo { get; } = new Utils.Drawing.StyleObjectInfoArgs(); }
 }
 namespace DevExpress.XtraEditors
 {
     public partial class BaseButton { protected virtual Drawing.BaseControlPainter CreatePainter() => new Drawing.BaseButtonPainter(); }
-    public class TokenEdit : BaseEdit
+    public partial class TokenEdit : BaseEdit
     {
         protected override Repository.RepositoryItem CreateRepositoryItem() => new Repository.RepositoryItemTokenEdit();
         protected override Control CreateInnerControl() => new TextBox();
     }
-    public class FilterControl : Control
+    public partial class FilterControl : Control
     {
         public object SourceControl { get; set; }
         public Data.Filtering.CriteriaOperator FilterCriteria { get; set; }
@@ -60,9 +60,9 @@ namespace DevExpress.XtraEditors
         public event EventHandler<FilterControlEventArgs> FilterChanged2;
         public void ApplyFilter() { }
     }
-    public class FilterControlEventArgs : EventArgs { }
-    public class FilterColumnCollection : List<Filtering.FilterColumn> { }
-    public class FilterEditorControl : Control
+    public partial class FilterControlEventArgs : EventArgs { }
+    public partial class FilterColumnCollection : List<Filtering.FilterColumn> { }
+    public partial class FilterEditorControl : Control
     {
         public object SourceControl { get; set; }
         public Data.Filtering.CriteriaOperator FilterCriteria { get; set; }
@@ -80,38 +80,38 @@ namespace DevExpress.XtraEditors
     public interface IFilterControl2 { }
     public delegate void FilterTextChangedEventHandler(object sender, FilterTextChangedEventArgs e);
     public enum FilterEditorViewMode { Visual, Text, VisualAndText, TextAndVisual }
-    public class FilterControlViewInfo { }
-    public class PopupBaseForm : Form { public PopupBaseEdit OwnerEdit { get; set; } }
-    public class PopupLookUpEditForm : PopupBaseForm { }
+    public partial class FilterControlViewInfo { }
+    public partial class PopupBaseForm : Form { public PopupBaseEdit OwnerEdit { get; set; } }
+    public partial class PopupLookUpEditForm : PopupBaseForm { }
 }
 namespace DevExpress.XtraEditors.Filtering
 {
-    public class FilterColumn { public virtual string FieldName { get; set; } public virtual string ColumnCaption { get; set; } public virtual Type ColumnType { get; set; } public virtual Repository.RepositoryItem ColumnEditor { get; set; } public virtual Image Image { get; set; } public virtual bool IsList => false; }
-    public class UnboundFilterColumn : FilterColumn { }
+    public partial class FilterColumn { public virtual string FieldName { get; set; } public virtual string ColumnCaption { get; set; } public virtual Type ColumnType { get; set; } public virtual Repository.RepositoryItem ColumnEditor { get; set; } public virtual Image Image { get; set; } public virtual bool IsList => false; }
+    public partial class UnboundFilterColumn : FilterColumn { }
 }
 namespace DevExpress.XtraEditors.Popup
 {
-    public class PopupSearchLookUpEditForm : PopupBaseForm { public object Properties { get; set; } public TextEdit FindEdit2 { get; set; } public object ViewInfo { get; set; } protected virtual void FindClick(string text, bool isButtonClick) { } }
-    public class PopupGridLookUpEditForm : PopupBaseForm { }
+    public partial class PopupSearchLookUpEditForm : PopupBaseForm { public object Properties { get; set; } public TextEdit FindEdit2 { get; set; } public object ViewInfo { get; set; } protected virtual void FindClick(string text, bool isButtonClick) { } }
+    public partial class PopupGridLookUpEditForm : PopupBaseForm { }
 }
 namespace DevExpress.XtraEditors.Registrator
 {
-    public class EditorClassInfo { public EditorClassInfo(string name, Type editorType, Type repositoryType, Type viewInfoType, object painter, bool designTimeVisible) { Name = name; EditorType = editorType; RepositoryType = repositoryType; } public EditorClassInfo(string name, Type editorType, Type repositoryType, Type viewInfoType, object painter, bool designTimeVisible, Image image, Type accessible) : this(name, editorType, repositoryType, viewInfoType, painter, designTimeVisible) { } public string Name { get; } public Type EditorType { get; } public Type RepositoryType { get; } }
-    public class EditorRegistrationInfo { public static EditorRegistrationInfo Default { get; } = new EditorRegistrationInfo(); public List<EditorClassInfo> Editors { get; } = new List<EditorClassInfo>(); }
-    public class UserRepositoryItemAttribute : Attribute { public UserRepositoryItemAttribute(string name) { Name = name; } public string Name { get; } }
-    public class UserRepositoryItem : UserRepositoryItemAttribute { public UserRepositoryItem(string name) : base(name) { } }
+    public partial class EditorClassInfo { public EditorClassInfo(string name, Type editorType, Type repositoryType, Type viewInfoType, object painter, bool designTimeVisible) { Name = name; EditorType = editorType; RepositoryType = repositoryType; } public EditorClassInfo(string name, Type editorType, Type repositoryType, Type viewInfoType, object painter, bool designTimeVisible, Image image, Type accessible) : this(name, editorType, repositoryType, viewInfoType, painter, designTimeVisible) { } public string Name { get; } public Type EditorType { get; } public Type RepositoryType { get; } }
+    public partial class EditorRegistrationInfo { public static EditorRegistrationInfo Default { get; } = new EditorRegistrationInfo(); public List<EditorClassInfo> Editors { get; } = new List<EditorClassInfo>(); }
+    public partial class UserRepositoryItemAttribute : Attribute { public UserRepositoryItemAttribute(string name) { Name = name; } public string Name { get; } }
+    public partial class UserRepositoryItem : UserRepositoryItemAttribute { public UserRepositoryItem(string name) : base(name) { } }
 }
-namespace DevExpress.XtraEditors.Design { public class ExpressionEditorForm : Form { public ExpressionEditorForm(object contextInstance, object editorControl) { } public string Expression { get; set; } } public class ConditionExpressionEditorForm : ExpressionEditorForm { public ConditionExpressionEditorForm(object a, object b) : base(a, b) { } } }
+namespace DevExpress.XtraEditors.Design { public partial class ExpressionEditorForm : Form { public ExpressionEditorForm(object contextInstance, object editorControl) { } public string Expression { get; set; } } public class ConditionExpressionEditorForm : ExpressionEditorForm { public ConditionExpressionEditorForm(object a, object b) : base(a, b) { } } }
 namespace DevExpress.XtraEditors.Designer.Utils { }
-namespace DevExpress.XtraEditors.Customization { public class CustomizationListBoxBase : ListBox { } }
-namespace DevExpress.XtraEditors.ColorWheel { public class ColorWheelForm : Form { public Color SelectedColor { get; set; } public bool IsDefaultColor { get; set; } public object SkinMaskColor { get; set; } public object SkinMaskColor2 { get; set; } public object SkinMaskColorPalette { get; set; } public object SourceLookAndFeel { get; set; } public bool ShowOrderButtons { get; set; } } }
-namespace DevExpress.XtraEditors.Calendar { public class CalendarControl : MonthCalendar { public DateTime DateTime { get => SelectionStart; set => SetDate(value); } public object EditValue { get => SelectionStart; set { if (value is DateTime d) SetDate(d); } } } }
+namespace DevExpress.XtraEditors.Customization { public partial class CustomizationListBoxBase : ListBox { } }
+namespace DevExpress.XtraEditors.ColorWheel { public partial class ColorWheelForm : Form { public Color SelectedColor { get; set; } public bool IsDefaultColor { get; set; } public object SkinMaskColor { get; set; } public object SkinMaskColor2 { get; set; } public object SkinMaskColorPalette { get; set; } public object SourceLookAndFeel { get; set; } public bool ShowOrderButtons { get; set; } } }
+namespace DevExpress.XtraEditors.Calendar { public partial class CalendarControl : MonthCalendar { public DateTime DateTime { get => SelectionStart; set => SetDate(value); } public object EditValue { get => SelectionStart; set { if (value is DateTime d) SetDate(d); } } } }
 namespace DevExpress.XtraEditors.Windows.Forms { }
 namespace DevExpress.XtraEditors.DXErrorProvider
 {
     /// <summary>An error provider: SetError shows the text through a Windows Forms ErrorProvider and keeps it; a
     /// bound data source's IDXDataErrorInfo errors are read for the controls bound to it.</summary>
-    public class DXErrorProvider : Component
+    public partial class DXErrorProvider : Component
     {
         readonly ErrorProvider inner = new ErrorProvider { BlinkStyle = ErrorBlinkStyle.NeverBlink };
         readonly Dictionary<Control, ErrorInfo> errors = new Dictionary<Control, ErrorInfo>();
@@ -140,20 +140,20 @@ namespace DevExpress.XtraEditors.DXErrorProvider
         public static Image GetErrorIcon(ErrorType t, object o) => SystemIcons.Error.ToBitmap();
     }
     public enum ConditionOperator { None, Equals, NotEquals, Between, NotBetween, Less, Greater, GreaterOrEqual, LessOrEqual, BeginsWith, EndsWith, Contains, NotContains, Like, NotLike, IsBlank, IsNotBlank, AnyOf, NotAnyOf }
-    public abstract class ValidationRuleBase
+    public abstract partial class ValidationRuleBase
     {
         public string ErrorText { get; set; } = "";
         public ErrorType ErrorType { get; set; } = ErrorType.Default;
         public object Tag { get; set; }
         public abstract bool Validate(Control control, object value);
     }
-    public class ValidationRule : ValidationRuleBase
+    public partial class ValidationRule : ValidationRuleBase
     {
         public override bool Validate(Control control, object value) => true;
         public static object GetValue(Control c) => c is BaseEdit e ? e.EditValue : c?.Text;
     }
     /// <summary>Checks one condition against a control's value.</summary>
-    public class ConditionValidationRule : ValidationRule
+    public partial class ConditionValidationRule : ValidationRule
     {
         public ConditionValidationRule() { }
         public ConditionValidationRule(string name, ConditionOperator op) { ConditionOperator = op; }
@@ -185,15 +185,15 @@ namespace DevExpress.XtraEditors.DXErrorProvider
             return true;
         }
     }
-    public class CompareAgainstControlValidationRule : ValidationRule { public Control Control { get; set; } public CompareControlOperator CompareControlOperator { get; set; } public override bool Validate(Control control, object value) => CompareControlOperator != CompareControlOperator.Equals || XtraEditors.Repository.LookUpData.Same(value, GetValue(Control)); }
+    public partial class CompareAgainstControlValidationRule : ValidationRule { public Control Control { get; set; } public CompareControlOperator CompareControlOperator { get; set; } public override bool Validate(Control control, object value) => CompareControlOperator != CompareControlOperator.Equals || XtraEditors.Repository.LookUpData.Same(value, GetValue(Control)); }
     public enum CompareControlOperator { Equals, NotEquals, Less, Greater, LessOrEqual, GreaterOrEqual }
     public enum ValidationMode { Auto, Manual }
-    public class ValidationFailedEventArgs : EventArgs { public ValidationFailedEventArgs(Control c, string text) { InvalidControl = c; ErrorText = text; } public Control InvalidControl { get; } public string ErrorText { get; } }
+    public partial class ValidationFailedEventArgs : EventArgs { public ValidationFailedEventArgs(Control c, string text) { InvalidControl = c; ErrorText = text; } public Control InvalidControl { get; } public string ErrorText { get; } }
     public delegate void ValidationFailedEventHandler(object sender, ValidationFailedEventArgs e);
-    public class ValidationSucceededEventArgs : EventArgs { public ValidationSucceededEventArgs(Control c) { ValidControl = c; } public Control ValidControl { get; } }
+    public partial class ValidationSucceededEventArgs : EventArgs { public ValidationSucceededEventArgs(Control c) { ValidControl = c; } public Control ValidControl { get; } }
     public delegate void ValidationSucceededEventHandler(object sender, ValidationSucceededEventArgs e);
     /// <summary>Validation of controls by their rules: Validate checks each and marks the failing ones.</summary>
-    public class DXValidationProvider : DXErrorProvider
+    public partial class DXValidationProvider : DXErrorProvider
     {
         readonly Dictionary<Control, ValidationRuleBase> rules = new Dictionary<Control, ValidationRuleBase>();
         public DXValidationProvider() { }
@@ -222,7 +222,7 @@ namespace DevExpress.XtraSplashScreen
     public enum SplashFormStartPosition { Default, Manual }
     public enum ParentFormState { Locked, Unlocked }
     /// <summary>The wait/splash window: shows a small form with the caption and description sent to it.</summary>
-    public class SplashScreenManager : Component
+    public partial class SplashScreenManager : Component
     {
         public static SplashScreenManager Default { get; private set; }
         Form shown;
@@ -271,14 +271,14 @@ namespace DevExpress.XtraSplashScreen
         public void Invalidate() { }
         public static bool IsSplashFormVisible2 => Default?.IsSplashFormVisible ?? false;
     }
-    public class SplashScreen : XtraEditors.XtraForm { public virtual void ProcessCommand(Enum cmd, object arg) { } }
-    public class SplashFormBase : XtraEditors.XtraForm { public virtual void ProcessCommand(Enum cmd, object arg) { } }
+    public partial class SplashScreen : XtraEditors.XtraForm { public virtual void ProcessCommand(Enum cmd, object arg) { } }
+    public partial class SplashFormBase : XtraEditors.XtraForm { public virtual void ProcessCommand(Enum cmd, object arg) { } }
 }
 namespace DevExpress.XtraWaitForm
 {
-    public class WaitForm : XtraSplashScreen.SplashFormBase { public virtual void SetCaption(string c) { } public virtual void SetDescription(string d) { } }
+    public partial class WaitForm : XtraSplashScreen.SplashFormBase { public virtual void SetCaption(string c) { } public virtual void SetDescription(string d) { } }
     /// <summary>A progress panel: caption and description labels with a marquee bar.</summary>
-    public class ProgressPanel : XtraEditors.PanelControl
+    public partial class ProgressPanel : XtraEditors.PanelControl
     {
         readonly Label cap = new Label { Dock = DockStyle.Top, Height = 18, Font = new Font(SystemFonts.DefaultFont, FontStyle.Bold) };
         readonly Label desc = new Label { Dock = DockStyle.Top, Height = 18 };
@@ -308,12 +308,12 @@ namespace DevExpress.XtraNavBar
 {
     public enum NavPaneState { Expanded, Collapsed }
     public enum NavBarHitTest { None, Link, LinkImage, LinkCaption, GroupCaption, GroupCaptionButton, GroupTop, GroupBottom, NavigationPaneHeader }
-    public class NavElement { public string Caption { get; set; } = ""; public string Name { get; set; } public bool Visible { get; set; } = true; public object Tag { get; set; } public SuperToolTip SuperTip { get; set; } public string Hint { get; set; } public NavElementImageOptions ImageOptions { get; } = new NavElementImageOptions(); public AppearanceObject Appearance { get; } = new AppearanceObject(); public AppearanceObject AppearanceHotTracked { get; } = new AppearanceObject(); public AppearanceObject AppearancePressed { get; } = new AppearanceObject(); public Image SmallImage { get => ImageOptions.SmallImage; set => ImageOptions.SmallImage = value; } public Image LargeImage { get => ImageOptions.LargeImage; set => ImageOptions.LargeImage = value; } public int SmallImageIndex { get; set; } = -1; public int LargeImageIndex { get; set; } = -1; }
-    public class NavElementImageOptions { public Image SmallImage { get; set; } public Image LargeImage { get; set; } public object SvgImage { get; set; } public Size SvgImageSize { get; set; } public int SmallImageIndex { get; set; } = -1; public int LargeImageIndex { get; set; } = -1; }
-    public class NavBarItem : NavElement { public bool Enabled { get; set; } = true; public NavBarControl NavBar { get; set; } public event NavBarLinkEventHandler LinkClicked; public event NavBarLinkEventHandler LinkPressed; internal void RaiseClicked(NavBarItemLink l) { LinkPressed?.Invoke(this, new NavBarLinkEventArgs(l)); LinkClicked?.Invoke(this, new NavBarLinkEventArgs(l)); } }
-    public class NavBarItemLink { public NavBarItemLink(NavBarItem item) { Item = item; } public NavBarItem Item { get; } public NavBarGroup Group { get; internal set; } public string Caption => Item.Caption; public bool Visible { get; set; } = true; public object Tag { get => Item.Tag; set => Item.Tag = value; } }
-    public class NavLinkCollection : List<NavBarItemLink> { internal NavBarGroup owner; public NavBarItemLink Add(NavBarItem item) { var l = new NavBarItemLink(item) { Group = owner }; Add(l); owner?.NavBar?.Rebuild(); return l; } public void AddRange(NavBarItemLink[] links) { foreach (var l in links) { l.Group = owner; Add(l); } owner?.NavBar?.Rebuild(); } }
-    public class NavBarGroup : NavElement
+    public partial class NavElement { public string Caption { get; set; } = ""; public string Name { get; set; } public bool Visible { get; set; } = true; public object Tag { get; set; } public SuperToolTip SuperTip { get; set; } public string Hint { get; set; } public NavElementImageOptions ImageOptions { get; } = new NavElementImageOptions(); public AppearanceObject Appearance { get; } = new AppearanceObject(); public AppearanceObject AppearanceHotTracked { get; } = new AppearanceObject(); public AppearanceObject AppearancePressed { get; } = new AppearanceObject(); public Image SmallImage { get => ImageOptions.SmallImage; set => ImageOptions.SmallImage = value; } public Image LargeImage { get => ImageOptions.LargeImage; set => ImageOptions.LargeImage = value; } public int SmallImageIndex { get; set; } = -1; public int LargeImageIndex { get; set; } = -1; }
+    public partial class NavElementImageOptions { public Image SmallImage { get; set; } public Image LargeImage { get; set; } public object SvgImage { get; set; } public Size SvgImageSize { get; set; } public int SmallImageIndex { get; set; } = -1; public int LargeImageIndex { get; set; } = -1; }
+    public partial class NavBarItem : NavElement { public bool Enabled { get; set; } = true; public NavBarControl NavBar { get; set; } public event NavBarLinkEventHandler LinkClicked; public event NavBarLinkEventHandler LinkPressed; internal void RaiseClicked(NavBarItemLink l) { LinkPressed?.Invoke(this, new NavBarLinkEventArgs(l)); LinkClicked?.Invoke(this, new NavBarLinkEventArgs(l)); } }
+    public partial class NavBarItemLink { public NavBarItemLink(NavBarItem item) { Item = item; } public NavBarItem Item { get; } public NavBarGroup Group { get; internal set; } public string Caption => Item.Caption; public bool Visible { get; set; } = true; public object Tag { get => Item.Tag; set => Item.Tag = value; } }
+    public partial class NavLinkCollection : List<NavBarItemLink> { internal NavBarGroup owner; public NavBarItemLink Add(NavBarItem item) { var l = new NavBarItemLink(item) { Group = owner }; Add(l); owner?.NavBar?.Rebuild(); return l; } public void AddRange(NavBarItemLink[] links) { foreach (var l in links) { l.Group = owner; Add(l); } owner?.NavBar?.Rebuild(); } }
+    public partial class NavBarGroup : NavElement
     {
         public NavBarGroup() { ItemLinks = new NavLinkCollection { owner = this }; }
         public NavBarGroup(string caption) : this() { Caption = caption; }
@@ -328,16 +328,16 @@ namespace DevExpress.XtraNavBar
         public bool IsVisible => Visible;
     }
     public enum NavBarGroupStyle { Default, SmallIconsText, LargeIconsText, SmallIconsList, LargeIconsList, ControlContainer }
-    public class NavBarGroupControlContainer : Panel { }
-    public class NavBarGroupCollection : List<NavBarGroup> { internal NavBarControl owner; public new NavBarGroup Add(NavBarGroup g) { g.NavBar = owner; base.Add(g); owner?.Rebuild(); return g; } public NavBarGroup Add() => Add(new NavBarGroup()); public void AddRange(NavBarGroup[] gs) { foreach (var g in gs) Add(g); } public NavBarGroup this[string caption] => this.FirstOrDefault(g => g.Caption == caption); }
-    public class NavItemCollection : List<NavBarItem> { internal NavBarControl owner; public new NavBarItem Add(NavBarItem i) { i.NavBar = owner; base.Add(i); return i; } public NavBarItem Add() => Add(new NavBarItem()); public void AddRange(NavBarItem[] items) { foreach (var i in items) Add(i); } }
-    public class NavBarLinkEventArgs : EventArgs { public NavBarLinkEventArgs(NavBarItemLink link) { Link = link; } public NavBarItemLink Link { get; } }
+    public partial class NavBarGroupControlContainer : Panel { }
+    public partial class NavBarGroupCollection : List<NavBarGroup> { internal NavBarControl owner; public new NavBarGroup Add(NavBarGroup g) { g.NavBar = owner; base.Add(g); owner?.Rebuild(); return g; } public NavBarGroup Add() => Add(new NavBarGroup()); public void AddRange(NavBarGroup[] gs) { foreach (var g in gs) Add(g); } public NavBarGroup this[string caption] => this.FirstOrDefault(g => g.Caption == caption); }
+    public partial class NavItemCollection : List<NavBarItem> { internal NavBarControl owner; public new NavBarItem Add(NavBarItem i) { i.NavBar = owner; base.Add(i); return i; } public NavBarItem Add() => Add(new NavBarItem()); public void AddRange(NavBarItem[] items) { foreach (var i in items) Add(i); } }
+    public partial class NavBarLinkEventArgs : EventArgs { public NavBarLinkEventArgs(NavBarItemLink link) { Link = link; } public NavBarItemLink Link { get; } }
     public delegate void NavBarLinkEventHandler(object sender, NavBarLinkEventArgs e);
-    public class NavBarGroupEventArgs : EventArgs { public NavBarGroupEventArgs(NavBarGroup g) { Group = g; } public NavBarGroup Group { get; } }
-    public class NavBarHitInfo { public NavBarGroup Group { get; set; } public NavBarItemLink Link { get; set; } public bool InLink => Link != null; public bool InGroup => Group != null; public bool InGroupCaption => Group != null && Link == null; public NavBarHitTest HitTest { get; set; } }
-    public class OptionsNavPane { public NavPaneState NavPaneState { get; set; } public int ExpandedWidth { get; set; } public bool ShowOverflowPanel { get; set; } = true; public bool ShowOverflowButton { get; set; } = true; public bool ShowExpandButton { get; set; } = true; public bool ShowSplitter { get; set; } = true; public bool ShowGroupImageInHeader { get; set; } public int MaxPopupFormHeight { get; set; } public bool AllowOptionsMenuItem { get; set; } }
+    public partial class NavBarGroupEventArgs : EventArgs { public NavBarGroupEventArgs(NavBarGroup g) { Group = g; } public NavBarGroup Group { get; } }
+    public partial class NavBarHitInfo { public NavBarGroup Group { get; set; } public NavBarItemLink Link { get; set; } public bool InLink => Link != null; public bool InGroup => Group != null; public bool InGroupCaption => Group != null && Link == null; public NavBarHitTest HitTest { get; set; } }
+    public partial class OptionsNavPane { public NavPaneState NavPaneState { get; set; } public int ExpandedWidth { get; set; } public bool ShowOverflowPanel { get; set; } = true; public bool ShowOverflowButton { get; set; } = true; public bool ShowExpandButton { get; set; } = true; public bool ShowSplitter { get; set; } = true; public bool ShowGroupImageInHeader { get; set; } public int MaxPopupFormHeight { get; set; } public bool AllowOptionsMenuItem { get; set; } }
     /// <summary>A nav bar: groups with their links on a TreeView; clicking a link raises LinkClicked.</summary>
-    public class NavBarControl : Control, ISupportInitialize
+    public partial class NavBarControl : Control, ISupportInitialize
     {
         readonly TreeView tree = new TreeView { Dock = DockStyle.Fill, HideSelection = false, ShowLines = false };
         public NavBarControl()
@@ -392,14 +392,14 @@ namespace DevExpress.XtraNavBar
             tree.EndUpdate();
         }
     }
-    public class NavBarAppearances : BaseAppearanceCollection { public AppearanceObject GroupHeader => Get("GroupHeader"); public AppearanceObject Item => Get("Item"); public AppearanceObject ItemHotTracked => Get("ItemHotTracked"); public AppearanceObject ItemPressed => Get("ItemPressed"); public AppearanceObject Background => Get("Background"); public AppearanceObject GroupHeaderActive => Get("GroupHeaderActive"); public AppearanceObject NavigationPaneHeader => Get("NavigationPaneHeader"); }
+    public partial class NavBarAppearances : BaseAppearanceCollection { public AppearanceObject GroupHeader => Get("GroupHeader"); public AppearanceObject Item => Get("Item"); public AppearanceObject ItemHotTracked => Get("ItemHotTracked"); public AppearanceObject ItemPressed => Get("ItemPressed"); public AppearanceObject Background => Get("Background"); public AppearanceObject GroupHeaderActive => Get("GroupHeaderActive"); public AppearanceObject NavigationPaneHeader => Get("NavigationPaneHeader"); }
 }
 namespace DevExpress.XtraTabbedMdi
 {
-    public class XtraMdiTabPage { public Form MdiChild { get; set; } public string Text { get; set; } public Image Image { get; set; } public bool ShowCloseButton2 { get; set; } }
-    public class MdiTabPageEventArgs : EventArgs { public MdiTabPageEventArgs(XtraMdiTabPage page) { Page = page; } public XtraMdiTabPage Page { get; } }
+    public partial class XtraMdiTabPage { public Form MdiChild { get; set; } public string Text { get; set; } public Image Image { get; set; } public bool ShowCloseButton2 { get; set; } }
+    public partial class MdiTabPageEventArgs : EventArgs { public MdiTabPageEventArgs(XtraMdiTabPage page) { Page = page; } public XtraMdiTabPage Page { get; } }
     public delegate void MdiTabPageEventHandler(object sender, MdiTabPageEventArgs e);
-    public class XtraTabbedMdiManager : Component { public XtraTabbedMdiManager() { } public XtraTabbedMdiManager(IContainer c) { c?.Add(this); } public Form MdiParent { get; set; } public List<XtraMdiTabPage> Pages { get; } = new List<XtraMdiTabPage>(); public XtraMdiTabPage SelectedPage { get; set; } public event MdiTabPageEventHandler PageAdded; public event MdiTabPageEventHandler PageRemoved; public event EventHandler SelectedPageChanged; }
+    public partial class XtraTabbedMdiManager : Component { public XtraTabbedMdiManager() { } public XtraTabbedMdiManager(IContainer c) { c?.Add(this); } public Form MdiParent { get; set; } public List<XtraMdiTabPage> Pages { get; } = new List<XtraMdiTabPage>(); public XtraMdiTabPage SelectedPage { get; set; } public event MdiTabPageEventHandler PageAdded; public event MdiTabPageEventHandler PageRemoved; public event EventHandler SelectedPageChanged; }
 }
 namespace DevExpress.Utils.Serializing
 {
@@ -409,14 +409,14 @@ namespace DevExpress.Utils.Serializing
         void ResetProperties(OptionsLayoutBase options);
     }
     public interface IXtraSerializable { void OnEndDeserializing(string restoredVersion); void OnEndSerializing(); void OnStartDeserializing(LayoutAllowEventArgs e); void OnStartSerializing(); }
-    public class LayoutAllowEventArgs : EventArgs { public bool Allow { get; set; } = true; public string PreviousVersion { get; set; } }
-    public class XtraSerializableProperty : Attribute { public XtraSerializableProperty() { } public XtraSerializableProperty(int order) { } public XtraSerializableProperty(XtraSerializationVisibility v) { } public XtraSerializableProperty(XtraSerializationVisibility v, bool b) { } }
+    public partial class LayoutAllowEventArgs : EventArgs { public bool Allow { get; set; } = true; public string PreviousVersion { get; set; } }
+    public partial class XtraSerializableProperty : Attribute { public XtraSerializableProperty() { } public XtraSerializableProperty(int order) { } public XtraSerializableProperty(XtraSerializationVisibility v) { } public XtraSerializableProperty(XtraSerializationVisibility v, bool b) { } }
     public enum XtraSerializationVisibility { Hidden, Visible, Content, Collection, Reference, SimpleCollection, NameCollection }
 }
 namespace DevExpress.Utils.Taskbar
 {
     /// <summary>Taskbar progress of the main window: keeps the progress state it is given.</summary>
-    public class TaskbarAssistant : Component
+    public partial class TaskbarAssistant : Component
     {
         public TaskbarAssistant() { }
         public TaskbarAssistant(IContainer c) { c?.Add(this); }
@@ -433,12 +433,12 @@ namespace DevExpress.Utils.Taskbar.Core { public enum TaskbarButtonProgressMode 
 namespace DevExpress.Utils.Layout
 {
     public enum StackPanelLayoutDirection { LeftToRight, TopDown, RightToLeft, BottomUp }
-    public class StackPanel : FlowLayoutPanel { public StackPanelLayoutDirection LayoutDirection { get => ld; set { ld = value; FlowDirection = value == StackPanelLayoutDirection.TopDown ? FlowDirection.TopDown : value == StackPanelLayoutDirection.RightToLeft ? FlowDirection.RightToLeft : value == StackPanelLayoutDirection.BottomUp ? FlowDirection.BottomUp : FlowDirection.LeftToRight; } } StackPanelLayoutDirection ld; public bool UseSkinIndents { get; set; } }
-    public class TablePanel : TableLayoutPanel { }
+    public partial class StackPanel : FlowLayoutPanel { public StackPanelLayoutDirection LayoutDirection { get => ld; set { ld = value; FlowDirection = value == StackPanelLayoutDirection.TopDown ? FlowDirection.TopDown : value == StackPanelLayoutDirection.RightToLeft ? FlowDirection.RightToLeft : value == StackPanelLayoutDirection.BottomUp ? FlowDirection.BottomUp : FlowDirection.LeftToRight; } } StackPanelLayoutDirection ld; public bool UseSkinIndents { get; set; } }
+    public partial class TablePanel : TableLayoutPanel { }
 }
-namespace DevExpress.Utils.Svg { public class SvgPalette { public string Name { get; set; } public Dictionary<string, Color> Colors { get; } = new Dictionary<string, Color>(); public Color this[string name] { get => Colors.TryGetValue(name, out var c) ? c : Color.Empty; set => Colors[name] = value; } } public class SvgImage { public static SvgImage FromFile(string f) => new SvgImage(); public static SvgImage FromStream(System.IO.Stream s) => new SvgImage(); public double Width { get; set; } public double Height { get; set; } public Image Render(object palette, double scale = 1) => new Bitmap(Math.Max(1, (int)Width), Math.Max(1, (int)Height)); } public class SvgImageCollection : Dictionary<string, SvgImage> { } }
-namespace DevExpress.Utils.Svg.Extensions { public static class SvgSkinExtensions { public static bool IsSvgSkin(this LookAndFeel.UserLookAndFeel l) => false; } }
-namespace DevExpress.Utils.Filtering { public class FilteringUIContext : Component { public object Client { get; set; } public object ModelType { get; set; } public void RetrieveFields() { } } }
+namespace DevExpress.Utils.Svg { public partial class SvgPalette { public string Name { get; set; } public Dictionary<string, Color> Colors { get; } = new Dictionary<string, Color>(); public Color this[string name] { get => Colors.TryGetValue(name, out var c) ? c : Color.Empty; set => Colors[name] = value; } } public class SvgImage { public static SvgImage FromFile(string f) => new SvgImage(); public static SvgImage FromStream(System.IO.Stream s) => new SvgImage(); public double Width { get; set; } public double Height { get; set; } public Image Render(object palette, double scale = 1) => new Bitmap(Math.Max(1, (int)Width), Math.Max(1, (int)Height)); } public class SvgImageCollection : Dictionary<string, SvgImage> { } }
+namespace DevExpress.Utils.Svg.Extensions { public static partial class SvgSkinExtensions { public static bool IsSvgSkin(this LookAndFeel.UserLookAndFeel l) => false; } }
+namespace DevExpress.Utils.Filtering { public partial class FilteringUIContext : Component { public object Client { get; set; } public object ModelType { get; set; } public void RetrieveFields() { } } }
 namespace DevExpress.Utils.Filtering.Internal { }
 namespace DevExpress.Data.Filtering
 {
@@ -450,37 +450,37 @@ namespace DevExpress.Data.Filtering
 namespace DevExpress.Data
 {
     public interface IDataColumnInfo { string Caption { get; } List<IDataColumnInfo> Columns { get; } DataControllerBase Controller { get; } string FieldName { get; } Type FieldType { get; } string Name { get; } string UnboundExpression { get; } }
-    public class DataControllerBase { }
-    public class ServerModeDataController : BaseGridController { public virtual void PopulateColumns() { } }
-    public class NotifyingCollectionChangedEventArgs : EventArgs { }
-    public class NotifyingCollectionBeforeItemAddedEventArgs : EventArgs { public object Item { get; set; } public bool Cancel { get; set; } }
+    public partial class DataControllerBase { }
+    public partial class ServerModeDataController : BaseGridController { public virtual void PopulateColumns() { } }
+    public partial class NotifyingCollectionChangedEventArgs : EventArgs { }
+    public partial class NotifyingCollectionBeforeItemAddedEventArgs : EventArgs { public object Item { get; set; } public bool Cancel { get; set; } }
 }
 namespace DevExpress.XtraGrid.Views.WinExplorer
 {
     public enum WinExplorerViewStyle { Default, ExtraLarge, Large, Medium, Small, Tiles, List, Content }
-    public class WinExplorerViewColumns { public Columns.GridColumn TextColumn { get; set; } public Columns.GridColumn DescriptionColumn { get; set; } public Columns.GridColumn CheckBoxColumn { get; set; } public Columns.GridColumn ExtraLargeImageColumn { get; set; } public Columns.GridColumn LargeImageColumn { get; set; } public Columns.GridColumn MediumImageColumn { get; set; } public Columns.GridColumn SmallImageColumn { get; set; } public Columns.GridColumn GroupColumn { get; set; } }
-    public class WinExplorerViewOptionsView { public WinExplorerViewStyle Style { get; set; } public bool ShowCheckBoxes { get; set; } public bool ShowExpandCollapseButtons { get; set; } public bool ShowViewCaption { get; set; } public bool DrawCheckedItemsAsSelected { get; set; } }
-    public class WinExplorerView : Base.ColumnView { protected internal override string ViewName => "WinExplorerView"; public WinExplorerViewColumns ColumnSet { get; } = new WinExplorerViewColumns(); public WinExplorerViewOptionsView OptionsViewStyles2 { get; } = new WinExplorerViewOptionsView(); public WinExplorerViewOptionsView OptionsView { get; } = new WinExplorerViewOptionsView(); public WinExplorerViewHitInfo CalcHitInfo(Point p) => new WinExplorerViewHitInfo(); }
-    public class WinExplorerViewHitInfo { public int RowHandle { get; set; } = GridControl.InvalidRowHandle; public bool InItem => RowHandle >= 0; }
+    public partial class WinExplorerViewColumns { public Columns.GridColumn TextColumn { get; set; } public Columns.GridColumn DescriptionColumn { get; set; } public Columns.GridColumn CheckBoxColumn { get; set; } public Columns.GridColumn ExtraLargeImageColumn { get; set; } public Columns.GridColumn LargeImageColumn { get; set; } public Columns.GridColumn MediumImageColumn { get; set; } public Columns.GridColumn SmallImageColumn { get; set; } public Columns.GridColumn GroupColumn { get; set; } }
+    public partial class WinExplorerViewOptionsView { public WinExplorerViewStyle Style { get; set; } public bool ShowCheckBoxes { get; set; } public bool ShowExpandCollapseButtons { get; set; } public bool ShowViewCaption { get; set; } public bool DrawCheckedItemsAsSelected { get; set; } }
+    public partial class WinExplorerView : Base.ColumnView { protected internal override string ViewName => "WinExplorerView"; public WinExplorerViewColumns ColumnSet { get; } = new WinExplorerViewColumns(); public WinExplorerViewOptionsView OptionsViewStyles2 { get; } = new WinExplorerViewOptionsView(); public WinExplorerViewOptionsView OptionsView { get; } = new WinExplorerViewOptionsView(); public WinExplorerViewHitInfo CalcHitInfo(Point p) => new WinExplorerViewHitInfo(); }
+    public partial class WinExplorerViewHitInfo { public int RowHandle { get; set; } = GridControl.InvalidRowHandle; public bool InItem => RowHandle >= 0; }
 }
-namespace DevExpress.XtraGrid.Views.WinExplorer.ViewInfo { public class WinExplorerViewInfo { } }
-namespace DevExpress.XtraGrid.Views.Card { public class CardView : Base.ColumnView { protected internal override string ViewName => "CardView"; } }
-namespace DevExpress.XtraGrid.Views.Layout { public class LayoutView : Base.ColumnView { protected internal override string ViewName => "LayoutView"; } }
-namespace DevExpress.XtraGrid.Views.Printing { public class GridViewPrintInfo { } }
-namespace DevExpress.XtraGrid.Views.BandedGrid.ViewInfo { public class BandedGridHitInfo : Grid.ViewInfo.GridHitInfo { } }
-namespace DevExpress.XtraGrid.Views.BandedGrid.Customization { public class BandedCustomizationForm : Grid.Customization.CustomizationForm { public BandedCustomizationForm(Grid.GridView v) : base(v) { } } }
-namespace DevExpress.XtraGrid.Blending { public class XtraGridBlending : Component { public GridControl GridControl { get; set; } public bool Enabled { get; set; } } }
-namespace DevExpress.XtraGrid.Drawing { public class GridPainter { } }
+namespace DevExpress.XtraGrid.Views.WinExplorer.ViewInfo { public partial class WinExplorerViewInfo { } }
+namespace DevExpress.XtraGrid.Views.Card { public partial class CardView : Base.ColumnView { protected internal override string ViewName => "CardView"; } }
+namespace DevExpress.XtraGrid.Views.Layout { public partial class LayoutView : Base.ColumnView { protected internal override string ViewName => "LayoutView"; } }
+namespace DevExpress.XtraGrid.Views.Printing { public partial class GridViewPrintInfo { } }
+namespace DevExpress.XtraGrid.Views.BandedGrid.ViewInfo { public partial class BandedGridHitInfo : Grid.ViewInfo.GridHitInfo { } }
+namespace DevExpress.XtraGrid.Views.BandedGrid.Customization { public partial class BandedCustomizationForm : Grid.Customization.CustomizationForm { public BandedCustomizationForm(Grid.GridView v) : base(v) { } } }
+namespace DevExpress.XtraGrid.Blending { public partial class XtraGridBlending : Component { public GridControl GridControl { get; set; } public bool Enabled { get; set; } } }
+namespace DevExpress.XtraGrid.Drawing { public partial class GridPainter { } }
 namespace DevExpress.XtraGrid.Designer { }
 namespace DevExpress.XtraBars.Docking2010.Views.Widget { }
 
 namespace DevExpress.Utils.Menu
 {
     /// <summary>The default menu manager: shows a DXPopupMenu as a context menu.</summary>
-    public class StandardExMenuManager : IDXMenuManager { public void ShowPopupMenu(DXPopupMenu menu, Control control, Point pos) => menu?.ShowPopup(control, pos); }
+    public partial class StandardExMenuManager : IDXMenuManager { public void ShowPopupMenu(DXPopupMenu menu, Control control, Point pos) => menu?.ShowPopup(control, pos); }
 }
 namespace DevExpress.Compression
 {
-    public class ProgressEventArgs : EventArgs { public ProgressEventArgs(double progress) { Progress = progress; } public double Progress { get; } public bool CanContinue { get; set; } = true; }
+    public partial class ProgressEventArgs : EventArgs { public ProgressEventArgs(double progress) { Progress = progress; } public double Progress { get; } public bool CanContinue { get; set; } = true; }
     public delegate void ProgressEventHandler(object sender, ProgressEventArgs e);
 }

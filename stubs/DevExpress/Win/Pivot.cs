@@ -19,7 +19,7 @@ namespace DevExpress.XtraPivotGrid
     public enum PivotArea { RowArea, ColumnArea, FilterArea, DataArea }
     public enum PivotGroupInterval { Default, Date, DateDay, DateDayOfWeek, DateDayOfYear, DateWeekOfMonth, DateWeekOfYear, DateMonth, DateQuarter, DateYear, YearAge, MonthAge, WeekAge, DayAge, Alphabetical, Numeric, Hour, Custom }
 
-    public class PivotGridField
+    public partial class PivotGridField
     {
         public PivotGridField() { }
         public PivotGridField(string fieldName, PivotArea area) { FieldName = fieldName; Area = area; }
@@ -40,7 +40,7 @@ namespace DevExpress.XtraPivotGrid
         public int Index => Owner == null ? -1 : Owner.Fields.IndexOf(this);
     }
 
-    public class PivotGridFieldCollection : System.Collections.ObjectModel.Collection<PivotGridField>
+    public partial class PivotGridFieldCollection : System.Collections.ObjectModel.Collection<PivotGridField>
     {
         readonly PivotGridControl owner;
         public PivotGridFieldCollection(PivotGridControl owner) { this.owner = owner; }
@@ -51,10 +51,10 @@ namespace DevExpress.XtraPivotGrid
         public PivotGridField this[string fieldName] => this.FirstOrDefault(f => f.FieldName == fieldName);
     }
 
-    public class PivotGridOptionsBehavior { public bool UseAsyncMode { get; set; } }
-    public class PivotGridCells { readonly PivotGridControl owner; public PivotGridCells(PivotGridControl o) { owner = o; } public int RowCount => owner.DataSource == null ? 0 : (owner.DataSource as System.Collections.IList)?.Count ?? 0; }
+    public partial class PivotGridOptionsBehavior { public bool UseAsyncMode { get; set; } }
+    public partial class PivotGridCells { readonly PivotGridControl owner; public PivotGridCells(PivotGridControl o) { owner = o; } public int RowCount => owner.DataSource == null ? 0 : (owner.DataSource as System.Collections.IList)?.Count ?? 0; }
 
-    public class PivotGridControl : Control
+    public partial class PivotGridControl : Control
     {
         public PivotGridControl() { Fields = new PivotGridFieldCollection(this); Cells = new PivotGridCells(this); }
         public PivotGridFieldCollection Fields { get; }

@@ -14,7 +14,7 @@ namespace DevExpress.XtraEditors.Mask
 {
     public enum MaskType { None, DateTime, DateTimeAdvancingCaret, Numeric, RegEx, Regular, Simple, Custom, TimeSpan, DateOnly, TimeOnly }
     public enum AutoCompleteType { Default, None, Strong, Optimistic }
-    public class MaskProperties
+    public partial class MaskProperties
     {
         public MaskType MaskType { get; set; }
         public string EditMask { get; set; } = "";
@@ -28,7 +28,7 @@ namespace DevExpress.XtraEditors.Mask
         public System.Globalization.CultureInfo Culture { get; set; }
         public void Assign(MaskProperties o) { MaskType = o.MaskType; EditMask = o.EditMask; UseMaskAsDisplayFormat = o.UseMaskAsDisplayFormat; }
     }
-    public class MaskSettings
+    public partial class MaskSettings
     {
         readonly Dictionary<string, object> values = new Dictionary<string, object>();
         public string MaskManagerType { get; set; }
@@ -44,7 +44,7 @@ namespace DevExpress.XtraEditors.Repository
     public enum CalendarView { Default, Classic, Vista, TouchUI, ClassicNew }
     public enum VistaCalendarViewStyle { Default, MonthView, YearView, YearsGroupView, CenturyView, QuarterView }
     /// <summary>Settings of an editor; an in-place grid column editor is one of these too.</summary>
-    public class RepositoryItem : Component
+    public partial class RepositoryItem : Component
     {
         public event EventHandler EditValueChanged;
         public event ChangingEventHandler EditValueChanging;
@@ -135,7 +135,7 @@ namespace DevExpress.XtraEditors.Repository
         internal void RaiseMouseDown(object s, MouseEventArgs e) => MouseDown?.Invoke(s, e);
         internal void RaiseValidating(object s) => Validating?.Invoke(s, EventArgs.Empty);
     }
-    public class RepositoryItemTextEdit : RepositoryItem
+    public partial class RepositoryItemTextEdit : RepositoryItem
     {
         public Mask.MaskProperties Mask { get; } = new Mask.MaskProperties();
         public Mask.MaskSettings MaskSettings { get; } = new Mask.MaskSettings();
@@ -160,9 +160,9 @@ namespace DevExpress.XtraEditors.Repository
             if (item is RepositoryItemTextEdit t) { Mask.Assign(t.Mask); PasswordChar = t.PasswordChar; MaxLength = t.MaxLength; CharacterCasing = t.CharacterCasing; }
         }
     }
-    public class ContextImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public ContextImageAlignment Alignment { get; set; } }
+    public partial class ContextImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public ContextImageAlignment Alignment { get; set; } }
     public enum ContextImageAlignment { Near, Far }
-    public class RepositoryItemButtonEdit : RepositoryItemTextEdit
+    public partial class RepositoryItemButtonEdit : RepositoryItemTextEdit
     {
         public RepositoryItemButtonEdit() { Buttons = new EditorButtonCollection(this); }
         public EditorButtonCollection Buttons { get; }
@@ -181,7 +181,7 @@ namespace DevExpress.XtraEditors.Repository
         }
     }
     public enum ShowDropDownMode { }
-    public class RepositoryItemPopupBase : RepositoryItemButtonEdit
+    public partial class RepositoryItemPopupBase : RepositoryItemButtonEdit
     {
         public RepositoryItemPopupBase() { Buttons.Add(new EditorButton(ButtonPredefines.Combo)); }
         public bool ImmediatePopup { get; set; }
@@ -203,14 +203,14 @@ namespace DevExpress.XtraEditors.Repository
         internal void RaiseCloseUp(object s, CloseUpEventArgs e) => CloseUp?.Invoke(s, e);
         internal void RaiseClosed(object s, ClosedEventArgs e) => Closed?.Invoke(s, e);
     }
-    public class RepositoryItemPopupBaseAutoSearchEdit : RepositoryItemPopupBase
+    public partial class RepositoryItemPopupBaseAutoSearchEdit : RepositoryItemPopupBase
     {
         public bool AutoComplete2 { get; set; }
         public PopupFilterMode PopupFilterMode { get; set; }
         public event ProcessNewValueEventHandler ProcessNewValue;
         internal bool RaiseProcessNewValue(object s, ProcessNewValueEventArgs e) { ProcessNewValue?.Invoke(s, e); return e.Handled; }
     }
-    public class RepositoryItemComboBox : RepositoryItemPopupBaseAutoSearchEdit
+    public partial class RepositoryItemComboBox : RepositoryItemPopupBaseAutoSearchEdit
     {
         public RepositoryItemComboBox() { Items = CreateItemCollection(); }
         protected virtual ComboBoxItemCollection CreateItemCollection() => new ComboBoxItemCollection(this);
@@ -229,7 +229,7 @@ namespace DevExpress.XtraEditors.Repository
             if (item is RepositoryItemComboBox c) { Items.Clear(); foreach (var i in c.Items) Items.Add(i); }
         }
     }
-    public class RepositoryItemImageComboBox : RepositoryItemComboBox
+    public partial class RepositoryItemImageComboBox : RepositoryItemComboBox
     {
         protected override ComboBoxItemCollection CreateItemCollection() => new ImageComboBoxItemCollection(this);
         public new ImageComboBoxItemCollection Items => (ImageComboBoxItemCollection)base.Items;
@@ -243,14 +243,14 @@ namespace DevExpress.XtraEditors.Repository
             return item != null ? item.Description : base.GetDisplayText(format, editValue);
         }
     }
-    public class RepositoryItemMRUEdit : RepositoryItemComboBox
+    public partial class RepositoryItemMRUEdit : RepositoryItemComboBox
     {
         public int MaxItemCount { get; set; } = 10;
         public event AddingMRUItemEventHandler AddingMRUItem;
         internal void RaiseAddingMRUItem(object s, AddingMRUItemEventArgs e) => AddingMRUItem?.Invoke(s, e);
         public override BaseEdit CreateEditor() => new MRUEdit();
     }
-    public class RepositoryItemLookUpEditBase : RepositoryItemPopupBaseAutoSearchEdit
+    public partial class RepositoryItemLookUpEditBase : RepositoryItemPopupBaseAutoSearchEdit
     {
         object dataSource;
         public object DataSource { get => dataSource; set { dataSource = value; OwnerEdit?.OnPropertiesChanged(); } }
@@ -299,7 +299,7 @@ namespace DevExpress.XtraEditors.Repository
         }
     }
     /// <summary>Reading rows and members of a lookup's data source (lists, list sources, data tables, persistent objects).</summary>
-    public static class LookUpData
+    public static partial class LookUpData
     {
         public static IList GetList(object ds)
         {
@@ -341,7 +341,7 @@ namespace DevExpress.XtraEditors.Repository
             return null;
         }
     }
-    public class RepositoryItemLookUpEdit : RepositoryItemLookUpEditBase
+    public partial class RepositoryItemLookUpEdit : RepositoryItemLookUpEditBase
     {
         public LookUpColumnInfoCollection Columns { get; } = new LookUpColumnInfoCollection();
         public bool ShowDropDown2 { get; set; }
@@ -349,7 +349,7 @@ namespace DevExpress.XtraEditors.Repository
         public void PopulateColumns() { Columns.Clear(); var rows = GetRows(); if (rows.Count > 0) foreach (PropertyDescriptor p in TypeDescriptor.GetProperties(rows[0])) Columns.Add(new LookUpColumnInfo(p.Name, p.DisplayName)); }
         public void ForceInitialize() { }
     }
-    public class RepositoryItemGridLookUpEditBase : RepositoryItemLookUpEditBase
+    public partial class RepositoryItemGridLookUpEditBase : RepositoryItemLookUpEditBase
     {
         public XtraGrid.Views.Grid.GridView View { get; set; } = new XtraGrid.Views.Grid.GridView();
         public XtraGrid.Views.Grid.GridView PopupView { get => View; set => View = value; }
@@ -358,16 +358,16 @@ namespace DevExpress.XtraEditors.Repository
         public ShowDropDown ShowDropDown2 { get; set; }
         public XtraGrid.Views.Base.ColumnView GetView() => View;
     }
-    public class RepositoryItemGridLookUpEdit : RepositoryItemGridLookUpEditBase
+    public partial class RepositoryItemGridLookUpEdit : RepositoryItemGridLookUpEditBase
     {
         public override BaseEdit CreateEditor() => new GridLookUpEdit();
     }
-    public class RepositoryItemSearchLookUpEdit : RepositoryItemGridLookUpEditBase
+    public partial class RepositoryItemSearchLookUpEdit : RepositoryItemGridLookUpEditBase
     {
         public bool ShowClearButton2 { get; set; }
         public override BaseEdit CreateEditor() => new SearchLookUpEdit();
     }
-    public class RepositoryItemDateEdit : RepositoryItemPopupBase
+    public partial class RepositoryItemDateEdit : RepositoryItemPopupBase
     {
         public CalendarView CalendarView { get; set; }
         public DefaultBoolean VistaDisplayMode { get; set; }
@@ -386,14 +386,14 @@ namespace DevExpress.XtraEditors.Repository
         public DayOfWeek FirstDayOfWeek { get; set; } = DayOfWeek.Monday;
         public override BaseEdit CreateEditor() => new DateEdit();
     }
-    public class RepositoryItemTimeEdit : RepositoryItemButtonEdit
+    public partial class RepositoryItemTimeEdit : RepositoryItemButtonEdit
     {
         public bool ShowDropDown3 { get; set; }
         public TimeEditStyle TimeEditStyle { get; set; }
         public override BaseEdit CreateEditor() => new TimeEdit();
     }
     public enum TimeEditStyle { SpinButtons, TouchUI }
-    public class RepositoryItemTimeSpanEdit : RepositoryItemTimeEdit
+    public partial class RepositoryItemTimeSpanEdit : RepositoryItemTimeEdit
     {
         public bool AllowEditDays { get; set; } = true;
         public bool AllowEditHours { get; set; } = true;
@@ -401,8 +401,8 @@ namespace DevExpress.XtraEditors.Repository
         public bool AllowEditSeconds { get; set; } = true;
         public override BaseEdit CreateEditor() => new TimeSpanEdit();
     }
-    public class RepositoryItemBaseSpinEdit : RepositoryItemButtonEdit { }
-    public class RepositoryItemSpinEdit : RepositoryItemBaseSpinEdit
+    public partial class RepositoryItemBaseSpinEdit : RepositoryItemButtonEdit { }
+    public partial class RepositoryItemSpinEdit : RepositoryItemBaseSpinEdit
     {
         public decimal MinValue { get; set; }
         public decimal MaxValue { get; set; }
@@ -411,7 +411,7 @@ namespace DevExpress.XtraEditors.Repository
         public SpinStyles SpinStyle { get; set; }
         public override BaseEdit CreateEditor() => new SpinEdit();
     }
-    public class RepositoryItemCalcEdit : RepositoryItemPopupBase
+    public partial class RepositoryItemCalcEdit : RepositoryItemPopupBase
     {
         public int Precision { get; set; } = 6;
         public decimal MinValue { get; set; }
@@ -419,7 +419,7 @@ namespace DevExpress.XtraEditors.Repository
         public bool ShowCloseButton { get; set; }
         public override BaseEdit CreateEditor() => new CalcEdit();
     }
-    public class RepositoryItemMemoEdit : RepositoryItemTextEdit
+    public partial class RepositoryItemMemoEdit : RepositoryItemTextEdit
     {
         public bool WordWrap { get; set; } = true;
         public ScrollBars ScrollBars { get; set; } = ScrollBars.Vertical;
@@ -428,13 +428,13 @@ namespace DevExpress.XtraEditors.Repository
         public bool AcceptsReturn { get; set; } = true;
         public override BaseEdit CreateEditor() => new MemoEdit();
     }
-    public class RepositoryItemMemoExEdit : RepositoryItemPopupBase
+    public partial class RepositoryItemMemoExEdit : RepositoryItemPopupBase
     {
         public bool ShowIcon { get; set; }
         public bool WordWrap { get; set; } = true;
         public ScrollBars ScrollBars { get; set; }
     }
-    public class RepositoryItemCheckEdit : RepositoryItem
+    public partial class RepositoryItemCheckEdit : RepositoryItem
     {
         string caption = "";
         public string Caption { get => caption; set { caption = value; OwnerEdit?.OnPropertiesChanged(); } }
@@ -462,9 +462,9 @@ namespace DevExpress.XtraEditors.Repository
             if (item is RepositoryItemCheckEdit c) { Caption = c.Caption; ValueChecked = c.ValueChecked; ValueUnchecked = c.ValueUnchecked; AllowGrayed = c.AllowGrayed; CheckedChanged += (s, e) => c.CheckedChanged?.Invoke(s, e); }
         }
     }
-    public class CheckBoxOptions { public CheckBoxStyle Style { get; set; } public object SvgImageSize { get; set; } }
+    public partial class CheckBoxOptions { public CheckBoxStyle Style { get; set; } public object SvgImageSize { get; set; } }
     public enum CheckBoxStyle { Default, CheckBox, Radio, SvgCheckBox1, SvgToggle1, SvgStar1, SvgHeart1, SvgFlag1, SvgLock1, SvgThumb1, SvgRadio1, SvgRadio2, SvgCheckBox2, Custom, SvgYesNo }
-    public class RepositoryItemPictureEdit : RepositoryItem
+    public partial class RepositoryItemPictureEdit : RepositoryItem
     {
         public PictureSizeMode SizeMode { get; set; }
         public bool ShowMenu { get; set; } = true;
@@ -485,9 +485,9 @@ namespace DevExpress.XtraEditors.Repository
         public override BaseEdit CreateEditor() => new PictureEdit();
     }
     public enum PictureAlignment { TopLeft, TopCenter, TopRight, MiddleLeft, MiddleCenter, MiddleRight, BottomLeft, BottomCenter, BottomRight }
-    public class ContextButtonOptions { public Color TopPanelColor { get; set; } public Color BottomPanelColor { get; set; } public int Indent { get; set; } public bool AllowGlyphSkinning { get; set; } }
-    public class ContextButtonCollection : List<object> { }
-    public class RepositoryItemRadioGroup : RepositoryItem
+    public partial class ContextButtonOptions { public Color TopPanelColor { get; set; } public Color BottomPanelColor { get; set; } public int Indent { get; set; } public bool AllowGlyphSkinning { get; set; } }
+    public partial class ContextButtonCollection : List<object> { }
+    public partial class RepositoryItemRadioGroup : RepositoryItem
     {
         public RadioGroupItemCollection Items { get; } = new RadioGroupItemCollection();
         public int Columns { get; set; }
@@ -498,7 +498,7 @@ namespace DevExpress.XtraEditors.Repository
         public override string GetDisplayText(FormatInfo format, object editValue) { foreach (RadioGroupItem i in Items) if (LookUpData.Same(i.Value, editValue)) return i.Description; return base.GetDisplayText(format, editValue); }
     }
     public enum RadioGroupItemsLayout { Default, Column, Flow }
-    public class RepositoryItemHyperLinkEdit : RepositoryItemButtonEdit
+    public partial class RepositoryItemHyperLinkEdit : RepositoryItemButtonEdit
     {
         public string Caption { get; set; }
         public bool SingleClick { get; set; }
@@ -507,12 +507,12 @@ namespace DevExpress.XtraEditors.Repository
         internal bool RaiseOpenLink(object s, OpenLinkEventArgs e) { OpenLink?.Invoke(s, e); return e.Handled; }
         public override BaseEdit CreateEditor() => new HyperLinkEdit();
     }
-    public class RepositoryItemPopupContainerEdit : RepositoryItemPopupBase
+    public partial class RepositoryItemPopupContainerEdit : RepositoryItemPopupBase
     {
         public PopupContainerControl PopupControl { get; set; }
         public bool ShowPopupCloseButton { get; set; } = true;
     }
-    public class RepositoryItemCheckedComboBoxEdit : RepositoryItemPopupContainerEdit
+    public partial class RepositoryItemCheckedComboBoxEdit : RepositoryItemPopupContainerEdit
     {
         public CheckedListBoxItemCollection Items { get; } = new CheckedListBoxItemCollection();
         public char SeparatorChar { get; set; } = ',';
@@ -548,10 +548,10 @@ namespace DevExpress.XtraEditors.Repository
         }
     }
     public enum EditValueTypeCollection { CSV, List }
-    public class RepositoryItemColorEdit : RepositoryItemPopupBase { public event EventHandler ColorChanged; internal void RaiseColorChanged(object s) => ColorChanged?.Invoke(s, EventArgs.Empty); public bool ShowSystemColors { get; set; } = true; public bool ShowWebColors { get; set; } = true; public bool StoreColorAsInteger { get; set; } }
-    public class RepositoryItemColorPickEdit : RepositoryItemColorEdit { public Color AutomaticColor { get; set; } public bool ShowMoreColorsButton { get; set; } public override BaseEdit CreateEditor() => new ColorPickEdit(); }
-    public class RepositoryItemFontEdit : RepositoryItemComboBox { }
-    public class RepositoryItemBaseProgressBar : RepositoryItem
+    public partial class RepositoryItemColorEdit : RepositoryItemPopupBase { public event EventHandler ColorChanged; internal void RaiseColorChanged(object s) => ColorChanged?.Invoke(s, EventArgs.Empty); public bool ShowSystemColors { get; set; } = true; public bool ShowWebColors { get; set; } = true; public bool StoreColorAsInteger { get; set; } }
+    public partial class RepositoryItemColorPickEdit : RepositoryItemColorEdit { public Color AutomaticColor { get; set; } public bool ShowMoreColorsButton { get; set; } public override BaseEdit CreateEditor() => new ColorPickEdit(); }
+    public partial class RepositoryItemFontEdit : RepositoryItemComboBox { }
+    public partial class RepositoryItemBaseProgressBar : RepositoryItem
     {
         public bool ShowTitle { get; set; }
         public bool PercentView { get; set; } = true;
@@ -561,15 +561,15 @@ namespace DevExpress.XtraEditors.Repository
         public DefaultBoolean ProgressKind2 { get; set; }
     }
     public enum ProgressViewStyle { Broken, Solid }
-    public class RepositoryItemProgressBar : RepositoryItemBaseProgressBar
+    public partial class RepositoryItemProgressBar : RepositoryItemBaseProgressBar
     {
         public int Minimum { get; set; }
         public int Maximum { get; set; } = 100;
         public int Step { get; set; } = 10;
         public override BaseEdit CreateEditor() => null;
     }
-    public class RepositoryItemMarqueeProgressBar : RepositoryItemBaseProgressBar { public int MarqueeAnimationSpeed { get; set; } = 100; }
-    public class RepositoryItemZoomTrackBar : RepositoryItem
+    public partial class RepositoryItemMarqueeProgressBar : RepositoryItemBaseProgressBar { public int MarqueeAnimationSpeed { get; set; } = 100; }
+    public partial class RepositoryItemZoomTrackBar : RepositoryItem
     {
         public int Minimum { get; set; }
         public int Maximum { get; set; } = 100;
@@ -579,30 +579,30 @@ namespace DevExpress.XtraEditors.Repository
         public bool ShowValueToolTip { get; set; }
         public int ScrollThumbStyle { get; set; }
     }
-    public class RepositoryItemTrackBar : RepositoryItemZoomTrackBar { }
-    public class RepositoryItemRichTextEdit : RepositoryItem { }
-    public class RepositoryItemTokenEdit : RepositoryItem { public char[] Separators2 { get; set; } }
-    public class RepositoryItemButtonEditEx : RepositoryItemButtonEdit { }
-    public class RepositoryItemImageEdit : RepositoryItemPopupBase { }
-    public class RepositoryItemPopupGalleryEdit : RepositoryItemPopupBase { }
-    public class RepositoryItemBreadCrumbEdit : RepositoryItemPopupBase { }
-    public class RepositoryItemTreeListLookUpEdit : RepositoryItemLookUpEditBase
+    public partial class RepositoryItemTrackBar : RepositoryItemZoomTrackBar { }
+    public partial class RepositoryItemRichTextEdit : RepositoryItem { }
+    public partial class RepositoryItemTokenEdit : RepositoryItem { public char[] Separators2 { get; set; } }
+    public partial class RepositoryItemButtonEditEx : RepositoryItemButtonEdit { }
+    public partial class RepositoryItemImageEdit : RepositoryItemPopupBase { }
+    public partial class RepositoryItemPopupGalleryEdit : RepositoryItemPopupBase { }
+    public partial class RepositoryItemBreadCrumbEdit : RepositoryItemPopupBase { }
+    public partial class RepositoryItemTreeListLookUpEdit : RepositoryItemLookUpEditBase
     {
         public XtraTreeList.TreeList TreeList { get; set; } = new XtraTreeList.TreeList();
         public override BaseEdit CreateEditor() => new TreeListLookUpEdit();
     }
-    public class RepositoryItemCollection : List<RepositoryItem>
+    public partial class RepositoryItemCollection : List<RepositoryItem>
     {
         public RepositoryItem Add(string editorName) { RepositoryItem r = new RepositoryItemTextEdit(); base.Add(r); return r; }
         public void AddRange(RepositoryItem[] items) => base.AddRange(items);
     }
-    public class PersistentRepository : Component
+    public partial class PersistentRepository : Component
     {
         public PersistentRepository() { }
         public PersistentRepository(IContainer c) { c?.Add(this); }
         public RepositoryItemCollection Items { get; } = new RepositoryItemCollection();
     }
-    public class EditorButtonSettings { }
-    public class ClearButton : EditorButton { public ClearButton() : base(ButtonPredefines.Clear) { } }
-    public class SearchButton : EditorButton { public SearchButton() : base(ButtonPredefines.Search) { } }
+    public partial class EditorButtonSettings { }
+    public partial class ClearButton : EditorButton { public ClearButton() : base(ButtonPredefines.Clear) { } }
+    public partial class SearchButton : EditorButton { public SearchButton() : base(ButtonPredefines.Search) { } }
 }

@@ -19,15 +19,15 @@ namespace DevExpress.XtraTab
     public enum TabMiddleClickFiringMode { Default, MouseUp, MouseDown, None }
     [Flags] public enum TabButtons { None = 0, Prev = 1, Next = 2, Close = 4, Default = 8 }
     public enum TabButtonShowMode { Default, Always, WhenNeeded, Never }
-    public class TabPageChangedEventArgs : EventArgs { public TabPageChangedEventArgs(XtraTabPage prevPage, XtraTabPage page) { PrevPage = prevPage; Page = page; } public XtraTabPage PrevPage { get; } public XtraTabPage Page { get; } }
+    public partial class TabPageChangedEventArgs : EventArgs { public TabPageChangedEventArgs(XtraTabPage prevPage, XtraTabPage page) { PrevPage = prevPage; Page = page; } public XtraTabPage PrevPage { get; } public XtraTabPage Page { get; } }
     public delegate void TabPageChangedEventHandler(object sender, TabPageChangedEventArgs e);
-    public class TabPageChangingEventArgs : TabPageChangedEventArgs { public TabPageChangingEventArgs(XtraTabPage prevPage, XtraTabPage page) : base(prevPage, page) { } public bool Cancel { get; set; } }
+    public partial class TabPageChangingEventArgs : TabPageChangedEventArgs { public TabPageChangingEventArgs(XtraTabPage prevPage, XtraTabPage page) : base(prevPage, page) { } public bool Cancel { get; set; } }
     public delegate void TabPageChangingEventHandler(object sender, TabPageChangingEventArgs e);
-    public class TabPageCancelEventArgs : CancelEventArgs { public TabPageCancelEventArgs(XtraTabPage page, bool cancel) : base(cancel) { Page = page; } public XtraTabPage Page { get; } }
+    public partial class TabPageCancelEventArgs : CancelEventArgs { public TabPageCancelEventArgs(XtraTabPage page, bool cancel) : base(cancel) { Page = page; } public XtraTabPage Page { get; } }
     public delegate void TabPageCancelEventHandler(object sender, TabPageCancelEventArgs e);
-    public class PageAppearance { public AppearanceObject Header { get; } = new AppearanceObject(); public AppearanceObject HeaderActive { get; } = new AppearanceObject(); public AppearanceObject HeaderHotTracked { get; } = new AppearanceObject(); public AppearanceObject HeaderDisabled { get; } = new AppearanceObject(); public AppearanceObject PageClient { get; } = new AppearanceObject(); }
-    public class XtraTabPageImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public int ImageIndex { get; set; } = -1; public Size SvgImageSize { get; set; } }
-    public class XtraTabPage : TabPage
+    public partial class PageAppearance { public AppearanceObject Header { get; } = new AppearanceObject(); public AppearanceObject HeaderActive { get; } = new AppearanceObject(); public AppearanceObject HeaderHotTracked { get; } = new AppearanceObject(); public AppearanceObject HeaderDisabled { get; } = new AppearanceObject(); public AppearanceObject PageClient { get; } = new AppearanceObject(); }
+    public partial class XtraTabPageImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public int ImageIndex { get; set; } = -1; public Size SvgImageSize { get; set; } }
+    public partial class XtraTabPage : TabPage
     {
         public XtraTabPage() { }
         public XtraTabPage(string text) : base(text) { }
@@ -51,7 +51,7 @@ namespace DevExpress.XtraTab
         public int Index2 => owner?.TabPages.IndexOf(this) ?? -1;
     }
     /// <summary>The pages of an XtraTabControl; hidden pages (PageVisible = False) stay in the collection but off the tab strip.</summary>
-    public class XtraTabPageCollection : IEnumerable<XtraTabPage>, IEnumerable
+    public partial class XtraTabPageCollection : IEnumerable<XtraTabPage>, IEnumerable
     {
         readonly List<XtraTabPage> pages = new List<XtraTabPage>();
         public XtraTabPageCollection(XtraTabControl tabControl) { TabControl = tabControl; }
@@ -75,7 +75,7 @@ namespace DevExpress.XtraTab
         public IEnumerator<XtraTabPage> GetEnumerator() => pages.ToList().GetEnumerator();
         IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }
-    public class XtraTabControl : TabControl
+    public partial class XtraTabControl : TabControl
     {
         XtraTabPageCollection tabPages;
         bool syncing;
@@ -169,9 +169,9 @@ namespace DevExpress.XtraTab
 namespace DevExpress.XtraTab.ViewInfo
 {
     public enum XtraTabHitTest { None, PageHeader, PageHeaderButtons, PageClient }
-    public class XtraTabHitInfo { public XtraTabPage Page { get; set; } public XtraTabHitTest HitTest { get; set; } }
-    public class CustomHeaderButtonEventArgs : EventArgs { public CustomHeaderButtonEventArgs(object button, XtraTabPage page) { Button = button; ActivePage = page; } public object Button { get; } public XtraTabPage ActivePage { get; } }
+    public partial class XtraTabHitInfo { public XtraTabPage Page { get; set; } public XtraTabHitTest HitTest { get; set; } }
+    public partial class CustomHeaderButtonEventArgs : EventArgs { public CustomHeaderButtonEventArgs(object button, XtraTabPage page) { Button = button; ActivePage = page; } public object Button { get; } public XtraTabPage ActivePage { get; } }
     public delegate void CustomHeaderButtonEventHandler(object sender, CustomHeaderButtonEventArgs e);
-    public class ClosePageButtonEventArgs : EventArgs { public ClosePageButtonEventArgs(object page) { Page = page; } public object Page { get; } }
+    public partial class ClosePageButtonEventArgs : EventArgs { public ClosePageButtonEventArgs(object page) { Page = page; } public object Page { get; } }
 }
-namespace DevExpress.XtraTab.Buttons { public class CustomHeaderButton { public CustomHeaderButton() { } public CustomHeaderButton(XtraEditors.Controls.ButtonPredefines kind) { Kind = kind; } public XtraEditors.Controls.ButtonPredefines Kind { get; set; } public string Caption { get; set; } public string ToolTip { get; set; } public object Tag { get; set; } public bool Visible { get; set; } = true; public bool Enabled { get; set; } = true; public Image Image { get; set; } } }
+namespace DevExpress.XtraTab.Buttons { public partial class CustomHeaderButton { public CustomHeaderButton() { } public CustomHeaderButton(XtraEditors.Controls.ButtonPredefines kind) { Kind = kind; } public XtraEditors.Controls.ButtonPredefines Kind { get; set; } public string Caption { get; set; } public string ToolTip { get; set; } public object Tag { get; set; } public bool Visible { get; set; } = true; public bool Enabled { get; set; } = true; public Image Image { get; set; } } }

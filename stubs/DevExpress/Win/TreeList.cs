@@ -20,7 +20,7 @@ namespace DevExpress.XtraTreeList
     public enum DefaultNodeCheckBoxStyle { Default, Check, Radio }
     public enum HitInfoType { None, Cell, Button, Column, ColumnEdge, Indent, StateImage, SelectImage, Row, RowIndicator, Empty, NodeCheckBox }
     public enum TreeLineStyle { None, Solid, Dark, Percent50, Light, Large, Wide }
-    public class TreeListAppearanceCollection : BaseAppearanceCollection
+    public partial class TreeListAppearanceCollection : BaseAppearanceCollection
     {
         public AppearanceObject Row => Get("Row");
         public AppearanceObject FocusedRow => Get("FocusedRow");
@@ -33,7 +33,7 @@ namespace DevExpress.XtraTreeList
         public AppearanceObject Empty => Get("Empty");
         public AppearanceObject TreeLine => Get("TreeLine");
     }
-    public class TreeListOptionsView
+    public partial class TreeListOptionsView
     {
         public bool ShowIndicator { get; set; } = true;
         public bool ShowColumns { get; set; } = true;
@@ -67,7 +67,7 @@ namespace DevExpress.XtraTreeList
         public DefaultBoolean ShowHierarchyIndentationLines { get; set; }
     }
     public enum DrawFocusRectStyle { None, CellFocus, RowFocus, RowFullFocus }
-    public class TreeListOptionsBehavior
+    public partial class TreeListOptionsBehavior
     {
         public bool Editable { get; set; } = true;
         public bool ReadOnly { get; set; }
@@ -95,50 +95,50 @@ namespace DevExpress.XtraTreeList
         public bool SmartMouseHover { get; set; }
     }
     public enum DragNodesMode { None, Single, Multiple }
-    public class TreeListOptionsSelection { public bool MultiSelect { get; set; } public bool EnableAppearanceFocusedCell { get; set; } = true; public bool EnableAppearanceFocusedRow { get; set; } = true; public bool InvertSelection { get; set; } public TreeListMultiSelectMode MultiSelectMode { get; set; } public bool UseIndicatorForSelection { get; set; } = true; public bool SelectNodesOnRightClick { get; set; } }
+    public partial class TreeListOptionsSelection { public bool MultiSelect { get; set; } public bool EnableAppearanceFocusedCell { get; set; } = true; public bool EnableAppearanceFocusedRow { get; set; } = true; public bool InvertSelection { get; set; } public TreeListMultiSelectMode MultiSelectMode { get; set; } public bool UseIndicatorForSelection { get; set; } = true; public bool SelectNodesOnRightClick { get; set; } }
     public enum TreeListMultiSelectMode { RowSelect, CellSelect }
-    public class TreeListOptionsFilter { public FilterMode FilterMode { get; set; } public bool AllowFilterEditor { get; set; } = true; public bool AllowMRUFilterList { get; set; } = true; public bool AllowColumnMRUFilterList { get; set; } = true; public DefaultBoolean ShowAllValuesInFilterPopup { get; set; } public bool ExpandNodesOnFiltering { get; set; } public FilterPopupMode2 DefaultFilterEditorView2 { get; set; } }
+    public partial class TreeListOptionsFilter { public FilterMode FilterMode { get; set; } public bool AllowFilterEditor { get; set; } = true; public bool AllowMRUFilterList { get; set; } = true; public bool AllowColumnMRUFilterList { get; set; } = true; public DefaultBoolean ShowAllValuesInFilterPopup { get; set; } public bool ExpandNodesOnFiltering { get; set; } public FilterPopupMode2 DefaultFilterEditorView2 { get; set; } }
     public enum FilterPopupMode2 { }
-    public class TreeListOptionsPrint { public bool PrintPageHeader { get; set; } = true; public bool PrintTree { get; set; } = true; public bool PrintAllNodes { get; set; } public bool UsePrintStyles { get; set; } public bool PrintReportFooter { get; set; } public bool PrintFilledTreeIndent { get; set; } public bool PrintTreeButtons { get; set; } = true; public bool PrintImages { get; set; } = true; public bool PrintHorzLines { get; set; } = true; public bool PrintVertLines { get; set; } = true; public bool AutoWidth { get; set; } = true; }
-    public class TreeListOptionsMenu { public bool EnableColumnMenu { get; set; } = true; public bool EnableFooterMenu { get; set; } = true; public bool EnableNodeMenu { get; set; } = true; public bool ShowExpandCollapseItems { get; set; } = true; public bool ShowAutoFilterRowItem { get; set; } = true; public bool ShowConditionalFormattingItem { get; set; } }
-    public class TreeListOptionsCustomization { public bool AllowFilter { get; set; } = true; public bool AllowSort { get; set; } = true; public bool AllowColumnMoving { get; set; } = true; public bool AllowColumnResizing { get; set; } = true; public bool AllowQuickHideColumns { get; set; } = true; public bool ShowBandsInCustomizationForm { get; set; } = true; public bool AllowBandMoving { get; set; } = true; public bool AllowBandResizing { get; set; } = true; public bool AllowChangeBandParent { get; set; } public bool AllowChangeColumnParent { get; set; } }
-    public class TreeListOptionsLayout : OptionsLayoutGrid { }
-    public class TreeListOptionsFind { public bool AlwaysVisible { get; set; } public bool AllowFindPanel { get; set; } = true; public string FindFilterColumns { get; set; } = "*"; public FilterMode FilterMode { get; set; } public bool ShowClearButton { get; set; } = true; public bool ShowFindButton { get; set; } = true; public bool ShowCloseButton { get; set; } = true; public bool HighlightFindResults { get; set; } = true; public Data.Filtering.FilterCondition Condition { get; set; } public int FindDelay { get; set; } }
-    public class FocusedNodeChangedEventArgs : EventArgs { public FocusedNodeChangedEventArgs(TreeListNode oldNode, TreeListNode node) { OldNode = oldNode; Node = node; } public TreeListNode OldNode { get; } public TreeListNode Node { get; } }
+    public partial class TreeListOptionsPrint { public bool PrintPageHeader { get; set; } = true; public bool PrintTree { get; set; } = true; public bool PrintAllNodes { get; set; } public bool UsePrintStyles { get; set; } public bool PrintReportFooter { get; set; } public bool PrintFilledTreeIndent { get; set; } public bool PrintTreeButtons { get; set; } = true; public bool PrintImages { get; set; } = true; public bool PrintHorzLines { get; set; } = true; public bool PrintVertLines { get; set; } = true; public bool AutoWidth { get; set; } = true; }
+    public partial class TreeListOptionsMenu { public bool EnableColumnMenu { get; set; } = true; public bool EnableFooterMenu { get; set; } = true; public bool EnableNodeMenu { get; set; } = true; public bool ShowExpandCollapseItems { get; set; } = true; public bool ShowAutoFilterRowItem { get; set; } = true; public bool ShowConditionalFormattingItem { get; set; } }
+    public partial class TreeListOptionsCustomization { public bool AllowFilter { get; set; } = true; public bool AllowSort { get; set; } = true; public bool AllowColumnMoving { get; set; } = true; public bool AllowColumnResizing { get; set; } = true; public bool AllowQuickHideColumns { get; set; } = true; public bool ShowBandsInCustomizationForm { get; set; } = true; public bool AllowBandMoving { get; set; } = true; public bool AllowBandResizing { get; set; } = true; public bool AllowChangeBandParent { get; set; } public bool AllowChangeColumnParent { get; set; } }
+    public partial class TreeListOptionsLayout : OptionsLayoutGrid { }
+    public partial class TreeListOptionsFind { public bool AlwaysVisible { get; set; } public bool AllowFindPanel { get; set; } = true; public string FindFilterColumns { get; set; } = "*"; public FilterMode FilterMode { get; set; } public bool ShowClearButton { get; set; } = true; public bool ShowFindButton { get; set; } = true; public bool ShowCloseButton { get; set; } = true; public bool HighlightFindResults { get; set; } = true; public Data.Filtering.FilterCondition Condition { get; set; } public int FindDelay { get; set; } }
+    public partial class FocusedNodeChangedEventArgs : EventArgs { public FocusedNodeChangedEventArgs(TreeListNode oldNode, TreeListNode node) { OldNode = oldNode; Node = node; } public TreeListNode OldNode { get; } public TreeListNode Node { get; } }
     public delegate void FocusedNodeChangedEventHandler(object sender, FocusedNodeChangedEventArgs e);
-    public class NodeEventArgs : EventArgs { public NodeEventArgs(TreeListNode node) { Node = node; } public TreeListNode Node { get; } }
+    public partial class NodeEventArgs : EventArgs { public NodeEventArgs(TreeListNode node) { Node = node; } public TreeListNode Node { get; } }
     public delegate void NodeEventHandler(object sender, NodeEventArgs e);
-    public class BeforeFocusNodeEventArgs : EventArgs { public BeforeFocusNodeEventArgs(TreeListNode oldNode, TreeListNode node) { OldNode = oldNode; Node = node; } public TreeListNode OldNode { get; } public TreeListNode Node { get; } public bool CanFocus { get; set; } = true; }
+    public partial class BeforeFocusNodeEventArgs : EventArgs { public BeforeFocusNodeEventArgs(TreeListNode oldNode, TreeListNode node) { OldNode = oldNode; Node = node; } public TreeListNode OldNode { get; } public TreeListNode Node { get; } public bool CanFocus { get; set; } = true; }
     public delegate void BeforeFocusNodeEventHandler(object sender, BeforeFocusNodeEventArgs e);
-    public class BeforeExpandEventArgs : NodeEventArgs { public BeforeExpandEventArgs(TreeListNode n) : base(n) { } public bool CanExpand { get; set; } = true; }
+    public partial class BeforeExpandEventArgs : NodeEventArgs { public BeforeExpandEventArgs(TreeListNode n) : base(n) { } public bool CanExpand { get; set; } = true; }
     public delegate void BeforeExpandEventHandler(object sender, BeforeExpandEventArgs e);
-    public class BeforeCollapseEventArgs : NodeEventArgs { public BeforeCollapseEventArgs(TreeListNode n) : base(n) { } public bool CanCollapse { get; set; } = true; }
+    public partial class BeforeCollapseEventArgs : NodeEventArgs { public BeforeCollapseEventArgs(TreeListNode n) : base(n) { } public bool CanCollapse { get; set; } = true; }
     public delegate void BeforeCollapseEventHandler(object sender, BeforeCollapseEventArgs e);
-    public class CellValueChangedEventArgs : NodeEventArgs { public CellValueChangedEventArgs(TreeListColumn column, TreeListNode node, object value) : base(node) { Column = column; Value = value; } public TreeListColumn Column { get; } public object Value { get; } public bool ChangedByUser { get; set; } = true; }
+    public partial class CellValueChangedEventArgs : NodeEventArgs { public CellValueChangedEventArgs(TreeListColumn column, TreeListNode node, object value) : base(node) { Column = column; Value = value; } public TreeListColumn Column { get; } public object Value { get; } public bool ChangedByUser { get; set; } = true; }
     public delegate void CellValueChangedEventHandler(object sender, CellValueChangedEventArgs e);
-    public class GetCustomNodeCellEditEventArgs : NodeEventArgs { public GetCustomNodeCellEditEventArgs(TreeListColumn column, TreeListNode node, RepositoryItem item) : base(node) { Column = column; RepositoryItem = item; } public TreeListColumn Column { get; } public RepositoryItem RepositoryItem { get; set; } }
+    public partial class GetCustomNodeCellEditEventArgs : NodeEventArgs { public GetCustomNodeCellEditEventArgs(TreeListColumn column, TreeListNode node, RepositoryItem item) : base(node) { Column = column; RepositoryItem = item; } public TreeListColumn Column { get; } public RepositoryItem RepositoryItem { get; set; } }
     public delegate void GetCustomNodeCellEditEventHandler(object sender, GetCustomNodeCellEditEventArgs e);
-    public class CustomRowFilterEventArgs : NodeEventArgs { public CustomRowFilterEventArgs(TreeListNode node) : base(node) { } public bool Visible { get; set; } = true; public bool Handled { get; set; } }
+    public partial class CustomRowFilterEventArgs : NodeEventArgs { public CustomRowFilterEventArgs(TreeListNode node) : base(node) { } public bool Visible { get; set; } = true; public bool Handled { get; set; } }
     public delegate void CustomRowFilterEventHandler(object sender, CustomRowFilterEventArgs e);
-    public class FilterNodeEventArgs : NodeEventArgs { public FilterNodeEventArgs(TreeListNode node) : base(node) { } public bool Handled { get; set; } }
+    public partial class FilterNodeEventArgs : NodeEventArgs { public FilterNodeEventArgs(TreeListNode node) : base(node) { } public bool Handled { get; set; } }
     public delegate void FilterNodeEventHandler(object sender, FilterNodeEventArgs e);
     public delegate void CalcNodeHeightEventHandler(object sender, CalcNodeHeightEventArgs e);
     public delegate void CustomDrawNodeButtonEventHandler(object sender, CustomDrawNodeButtonEventArgs e);
-    public class CalcNodeHeightEventArgs : NodeEventArgs { public CalcNodeHeightEventArgs(TreeListNode n, int h) : base(n) { NodeHeight = h; } public int NodeHeight { get; set; } }
-    public class CustomDrawNodeButtonEventArgs : EventArgs { public TreeListNode Node { get; set; } public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public bool Expanded { get; set; } public bool Handled { get; set; } public void DefaultDraw() { } }
-    public class CustomDrawNodeCellEventArgs : EventArgs { public TreeListNode Node { get; set; } public TreeListColumn Column { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public string CellText { get; set; } public object CellValue { get; set; } public bool Handled { get; set; } public void DefaultDraw() { } }
+    public partial class CalcNodeHeightEventArgs : NodeEventArgs { public CalcNodeHeightEventArgs(TreeListNode n, int h) : base(n) { NodeHeight = h; } public int NodeHeight { get; set; } }
+    public partial class CustomDrawNodeButtonEventArgs : EventArgs { public TreeListNode Node { get; set; } public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public bool Expanded { get; set; } public bool Handled { get; set; } public void DefaultDraw() { } }
+    public partial class CustomDrawNodeCellEventArgs : EventArgs { public TreeListNode Node { get; set; } public TreeListColumn Column { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public string CellText { get; set; } public object CellValue { get; set; } public bool Handled { get; set; } public void DefaultDraw() { } }
     public delegate void CustomDrawNodeCellEventHandler(object sender, CustomDrawNodeCellEventArgs e);
-    public class GetCustomNodeCellStyleEventArgs : EventArgs { public TreeListNode Node { get; set; } public TreeListColumn Column { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); }
-    public class GetStateImageEventArgs : NodeEventArgs { public GetStateImageEventArgs(TreeListNode n) : base(n) { } public int NodeImageIndex { get; set; } = -1; }
-    public class PopupMenuShowingEventArgs : EventArgs { public PopupMenuShowingEventArgs(Menu.TreeListMenu menu, Point point, bool allow) { Menu = menu; Point = point; Allow = allow; } public Menu.TreeListMenu Menu { get; set; } public Point Point { get; } public bool Allow { get; set; } public TreeListHitInfo HitInfo { get; set; } public TreeListMenuType MenuType { get; set; } }
+    public partial class GetCustomNodeCellStyleEventArgs : EventArgs { public TreeListNode Node { get; set; } public TreeListColumn Column { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); }
+    public partial class GetStateImageEventArgs : NodeEventArgs { public GetStateImageEventArgs(TreeListNode n) : base(n) { } public int NodeImageIndex { get; set; } = -1; }
+    public partial class PopupMenuShowingEventArgs : EventArgs { public PopupMenuShowingEventArgs(Menu.TreeListMenu menu, Point point, bool allow) { Menu = menu; Point = point; Allow = allow; } public Menu.TreeListMenu Menu { get; set; } public Point Point { get; } public bool Allow { get; set; } public TreeListHitInfo HitInfo { get; set; } public TreeListMenuType MenuType { get; set; } }
     public enum TreeListMenuType { User, Column, Summary, Node }
     public delegate void PopupMenuShowingEventHandler(object sender, PopupMenuShowingEventArgs e);
-    public class TreeListHitInfo { public HitInfoType HitInfoType { get; set; } public TreeListNode Node { get; set; } public TreeListColumn Column { get; set; } public Point MousePoint { get; set; } public bool InRow => Node != null; public bool InRowCell => Node != null && HitInfoType == HitInfoType.Cell; public bool InColumn => HitInfoType == HitInfoType.Column; }
-    public class VirtualTreeGetChildNodesInfo { public object Node { get; set; } public IEnumerable Children { get; set; } }
-    public class VirtualTreeGetCellValueInfo { public object Node { get; set; } public TreeListColumn Column { get; set; } public object CellData { get; set; } }
+    public partial class TreeListHitInfo { public HitInfoType HitInfoType { get; set; } public TreeListNode Node { get; set; } public TreeListColumn Column { get; set; } public Point MousePoint { get; set; } public bool InRow => Node != null; public bool InRowCell => Node != null && HitInfoType == HitInfoType.Cell; public bool InColumn => HitInfoType == HitInfoType.Column; }
+    public partial class VirtualTreeGetChildNodesInfo { public object Node { get; set; } public IEnumerable Children { get; set; } }
+    public partial class VirtualTreeGetCellValueInfo { public object Node { get; set; } public TreeListColumn Column { get; set; } public object CellData { get; set; } }
 
     /// <summary>The tree list: a TreeView showing its nodes' text (first visible column).</summary>
-    public class TreeList : Control, ISupportInitialize
+    public partial class TreeList : Control, ISupportInitialize
     {
         internal readonly TreeView Tree;
         bool treeSync;
@@ -381,7 +381,7 @@ namespace DevExpress.XtraTreeList
 }
 namespace DevExpress.XtraTreeList.Nodes
 {
-    public class TreeListNode
+    public partial class TreeListNode
     {
         static int nextId;
         internal TreeNode treeNode;
@@ -436,8 +436,8 @@ namespace DevExpress.XtraTreeList.Nodes
         public void UncheckAll() { CheckState = CheckState.Unchecked; foreach (var n in Nodes) n.UncheckAll(); }
         public void CheckAll() { CheckState = CheckState.Checked; foreach (var n in Nodes) n.CheckAll(); }
     }
-    public class TreeListAutoFilterNode : TreeListNode { public TreeListAutoFilterNode(TreeList t) : base(t) { } }
-    public class TreeListNodes : IEnumerable<TreeListNode>
+    public partial class TreeListAutoFilterNode : TreeListNode { public TreeListAutoFilterNode(TreeList t) : base(t) { } }
+    public partial class TreeListNodes : IEnumerable<TreeListNode>
     {
         readonly List<TreeListNode> list = new List<TreeListNode>();
         public TreeListNodes(TreeList owner, TreeListNode parent) { TreeList = owner; ParentNode = parent; }
@@ -459,13 +459,13 @@ namespace DevExpress.XtraTreeList.Nodes
         public IEnumerator<TreeListNode> GetEnumerator() => list.ToList().GetEnumerator();
         IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }
-    public abstract class TreeListOperation { public abstract void Execute(TreeListNode node); public virtual bool NeedsVisitChildren(TreeListNode node) => true; }
+    public abstract partial class TreeListOperation { public abstract void Execute(TreeListNode node); public virtual bool NeedsVisitChildren(TreeListNode node) => true; }
 }
 namespace DevExpress.XtraTreeList.Columns
 {
-    public class TreeListOptionsColumn { public bool AllowEdit { get; set; } = true; public bool ReadOnly { get; set; } public bool AllowFocus { get; set; } = true; public bool AllowSort { get; set; } = true; public bool AllowMove { get; set; } = true; public bool AllowSize { get; set; } = true; public bool FixedWidth { get; set; } public bool ShowInCustomizationForm { get; set; } = true; public bool AllowIncrementalSearch { get; set; } = true; public bool ShowCaption { get; set; } = true; public bool AllowMoveToCustomizationForm { get; set; } = true; public bool Printable2 { get; set; } public DefaultBoolean Printable { get; set; } public bool AllowFilter2 { get; set; } }
-    public class TreeListOptionsColumnFilter { public bool AllowFilter { get; set; } = true; public bool AllowAutoFilter { get; set; } = true; public DevExpress.XtraGrid.Columns.AutoFilterCondition AutoFilterCondition { get; set; } public DevExpress.XtraGrid.Columns.FilterPopupMode FilterPopupMode { get; set; } }
-    public class TreeListColumn
+    public partial class TreeListOptionsColumn { public bool AllowEdit { get; set; } = true; public bool ReadOnly { get; set; } public bool AllowFocus { get; set; } = true; public bool AllowSort { get; set; } = true; public bool AllowMove { get; set; } = true; public bool AllowSize { get; set; } = true; public bool FixedWidth { get; set; } public bool ShowInCustomizationForm { get; set; } = true; public bool AllowIncrementalSearch { get; set; } = true; public bool ShowCaption { get; set; } = true; public bool AllowMoveToCustomizationForm { get; set; } = true; public bool Printable2 { get; set; } public DefaultBoolean Printable { get; set; } public bool AllowFilter2 { get; set; } }
+    public partial class TreeListOptionsColumnFilter { public bool AllowFilter { get; set; } = true; public bool AllowAutoFilter { get; set; } = true; public DevExpress.XtraGrid.Columns.AutoFilterCondition AutoFilterCondition { get; set; } public DevExpress.XtraGrid.Columns.FilterPopupMode FilterPopupMode { get; set; } }
+    public partial class TreeListColumn
     {
         bool visible; int visibleIndex = -1;
         public TreeList TreeList { get; internal set; }
@@ -501,8 +501,8 @@ namespace DevExpress.XtraTreeList.Columns
         public string GetTextCaption() => GetCaption();
         public override string ToString() => GetCaption();
     }
-    public class TreeListColumnSummary { }
-    public class TreeListColumnCollection : IEnumerable<TreeListColumn>
+    public partial class TreeListColumnSummary { }
+    public partial class TreeListColumnCollection : IEnumerable<TreeListColumn>
     {
         readonly List<TreeListColumn> list = new List<TreeListColumn>();
         public TreeListColumnCollection(TreeList owner) { TreeList = owner; }
@@ -530,5 +530,5 @@ namespace DevExpress.XtraTreeList.Columns
 }
 namespace DevExpress.XtraTreeList.Menu
 {
-    public class TreeListMenu : Utils.Menu.DXPopupMenu { public TreeListMenu(TreeList t) { TreeList = t; } public TreeList TreeList { get; } }
+    public partial class TreeListMenu : Utils.Menu.DXPopupMenu { public TreeListMenu(TreeList t) { TreeList = t; } public TreeList TreeList { get; } }
 }

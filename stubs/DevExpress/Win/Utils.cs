@@ -26,7 +26,7 @@ namespace DevExpress.Utils
     public enum ContextItemVisibility { Auto, Visible, Hidden }
     public enum ToolTipControllerShowEventArgsType { }
 
-    public class TextOptions
+    public partial class TextOptions
     {
         public HorzAlignment HAlignment { get; set; }
         public VertAlignment VAlignment { get; set; }
@@ -44,7 +44,7 @@ namespace DevExpress.Utils
             return f;
         }
     }
-    public class AppearanceOptions
+    public partial class AppearanceOptions
     {
         public bool UseFont { get; set; }
         public bool UseForeColor { get; set; }
@@ -57,7 +57,7 @@ namespace DevExpress.Utils
         public void Assign(AppearanceOptions o) { if (o == null) return; UseFont = o.UseFont; UseForeColor = o.UseForeColor; UseBackColor = o.UseBackColor; UseBorderColor = o.UseBorderColor; UseTextOptions = o.UseTextOptions; UseImage = o.UseImage; HighPriority = o.HighPriority; }
     }
     /// <summary>An appearance: colours, font and text options that the owner reads; setting a member marks its Use flag.</summary>
-    public class AppearanceObject : IDisposable
+    public partial class AppearanceObject : IDisposable
     {
         public static Font DefaultFont { get; set; } = SystemFonts.DefaultFont;
         public static Font DefaultMenuFont { get; set; } = SystemFonts.MenuFont ?? SystemFonts.DefaultFont;
@@ -109,14 +109,14 @@ namespace DevExpress.Utils
         protected void OnChanged() => Changed?.Invoke(this, EventArgs.Empty);
         public void Dispose() { }
     }
-    public class SerializableAppearanceObject : AppearanceObject
+    public partial class SerializableAppearanceObject : AppearanceObject
     {
         public SerializableAppearanceObject() { }
         public SerializableAppearanceObject(AppearanceObject o) { Assign(o); }
         public override object Clone() { var a = new SerializableAppearanceObject(); a.Assign(this); return a; }
     }
-    public class AppearanceObjectEx : AppearanceObject { }
-    public class AppearanceDefault
+    public partial class AppearanceObjectEx : AppearanceObject { }
+    public partial class AppearanceDefault
     {
         public AppearanceDefault() { }
         public AppearanceDefault(Color foreColor, Color backColor) { ForeColor = foreColor; BackColor = backColor; }
@@ -125,7 +125,7 @@ namespace DevExpress.Utils
         public Font Font { get; set; }
     }
     /// <summary>A named set of appearances created on first use (Row, FocusedRow, HeaderPanel, ...).</summary>
-    public class BaseAppearanceCollection
+    public partial class BaseAppearanceCollection
     {
         readonly Dictionary<string, AppearanceObject> items = new Dictionary<string, AppearanceObject>();
         protected AppearanceObject Get(string name) { if (!items.TryGetValue(name, out var a)) items[name] = a = new AppearanceObject(name); return a; }
@@ -135,7 +135,7 @@ namespace DevExpress.Utils
         public void BeginUpdate() { }
         public void EndUpdate() { }
     }
-    public class FormatInfo
+    public partial class FormatInfo
     {
         public FormatType FormatType { get; set; }
         public string FormatString { get; set; } = "";
@@ -151,14 +151,14 @@ namespace DevExpress.Utils
         public void Reset() { FormatType = FormatType.None; FormatString = ""; }
         public bool IsEmpty => FormatType == FormatType.None && string.IsNullOrEmpty(FormatString);
     }
-    public class PointFloat
+    public partial class PointFloat
     {
         public PointFloat() { }
         public PointFloat(float x, float y) { X = x; Y = y; }
         public float X { get; set; }
         public float Y { get; set; }
     }
-    public class KeyShortcut
+    public partial class KeyShortcut
     {
         public static readonly KeyShortcut Empty = new KeyShortcut(Keys.None);
         public KeyShortcut() { }
@@ -167,8 +167,8 @@ namespace DevExpress.Utils
         public bool IsExist => Key != Keys.None;
         public override string ToString() => Key == Keys.None ? "" : new KeysConverter().ConvertToString(Key);
     }
-    public class ToolTipItemBase { }
-    public class ToolTipItem : ToolTipItemBase
+    public partial class ToolTipItemBase { }
+    public partial class ToolTipItem : ToolTipItemBase
     {
         public string Text { get; set; }
         public Image Image { get; set; }
@@ -177,11 +177,11 @@ namespace DevExpress.Utils
         public ToolTipItemImageOptions ImageOptions { get; } = new ToolTipItemImageOptions();
         public int LeftIndent { get; set; }
     }
-    public class ToolTipItemImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } }
-    public class ToolTipTitleItem : ToolTipItem { }
-    public class ToolTipSeparatorItem : ToolTipItemBase { }
-    public class ToolTipItemCollection : List<ToolTipItemBase> { }
-    public class SuperToolTip
+    public partial class ToolTipItemImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } }
+    public partial class ToolTipTitleItem : ToolTipItem { }
+    public partial class ToolTipSeparatorItem : ToolTipItemBase { }
+    public partial class ToolTipItemCollection : List<ToolTipItemBase> { }
+    public partial class SuperToolTip
     {
         public ToolTipItemCollection Items { get; } = new ToolTipItemCollection();
         public bool AllowHtmlText { get; set; }
@@ -200,14 +200,14 @@ namespace DevExpress.Utils
         public string ToolTipText { get { var s = new List<string>(); foreach (var i in Items) if (i is ToolTipItem t && !string.IsNullOrEmpty(t.Text)) s.Add(t.Text); return string.Join(Environment.NewLine, s); } }
         public bool IsEmpty => Items.Count == 0;
     }
-    public class SuperToolTipSetupArgs
+    public partial class SuperToolTipSetupArgs
     {
         public ToolTipTitleItem Title { get; } = new ToolTipTitleItem();
         public ToolTipItem Contents { get; } = new ToolTipItem();
         public ToolTipTitleItem Footer { get; } = new ToolTipTitleItem();
         public bool AllowHtmlText { get; set; }
     }
-    public class ToolTipControlInfo
+    public partial class ToolTipControlInfo
     {
         public ToolTipControlInfo() { }
         public ToolTipControlInfo(object obj, string text) { Object = obj; Text = text; }
@@ -226,7 +226,7 @@ namespace DevExpress.Utils
         public DefaultBoolean AllowHtmlTextProperty { get; set; }
         public int Interval { get; set; }
     }
-    public class ToolTipControllerGetActiveObjectInfoEventArgs : EventArgs
+    public partial class ToolTipControllerGetActiveObjectInfoEventArgs : EventArgs
     {
         public ToolTipControllerGetActiveObjectInfoEventArgs(Control c, object selectedObject, ToolTipControlInfo info, Point controlMousePosition)
         { SelectedControl = c; SelectedObject = selectedObject; Info = info; ControlMousePosition = controlMousePosition; }
@@ -236,7 +236,7 @@ namespace DevExpress.Utils
         public Point ControlMousePosition { get; }
     }
     public delegate void ToolTipControllerGetActiveObjectInfoEventHandler(object sender, ToolTipControllerGetActiveObjectInfoEventArgs e);
-    public class ToolTipControllerShowEventArgs : EventArgs
+    public partial class ToolTipControllerShowEventArgs : EventArgs
     {
         public string ToolTip { get; set; }
         public string Title { get; set; }
@@ -250,7 +250,7 @@ namespace DevExpress.Utils
         public ToolTipType ToolTipType { get; set; }
     }
     /// <summary>Tool-tip controller: shows its texts through a Windows Forms ToolTip.</summary>
-    public class ToolTipController : Component
+    public partial class ToolTipController : Component
     {
         public static ToolTipController DefaultController { get; } = new ToolTipController();
         readonly ToolTip tip = new ToolTip();
@@ -291,9 +291,9 @@ namespace DevExpress.Utils
         public ToolTipControllerShowEventArgs CreateShowArgs() => new ToolTipControllerShowEventArgs();
         protected internal void RaiseGetActiveObjectInfo(ToolTipControllerGetActiveObjectInfoEventArgs e) => GetActiveObjectInfo?.Invoke(this, e);
     }
-    public class ImageCollectionImageOptions { }
+    public partial class ImageCollectionImageOptions { }
     /// <summary>A list of images kept with their names (handed on to a Windows Forms ImageList for controls that want one).</summary>
-    public class ImageCollection : Component
+    public partial class ImageCollection : Component
     {
         public ImageCollection() { }
         public ImageCollection(IContainer container) { container?.Add(this); }
@@ -316,24 +316,24 @@ namespace DevExpress.Utils
             return null;
         }
     }
-    public class ImageCollectionStreamer
+    public partial class ImageCollectionStreamer
     {
         public ImageCollectionStreamer() { }
         public ImageCollectionStreamer(object owner) { }
     }
-    public class LayoutUpgradeEventArgs : EventArgs
+    public partial class LayoutUpgradeEventArgs : EventArgs
     {
         public LayoutUpgradeEventArgs(string previousVersion) { PreviousVersion = previousVersion; }
         public string PreviousVersion { get; }
         public string NewHostVersion { get; set; }
     }
     public delegate void LayoutUpgradeEventHandler(object sender, LayoutUpgradeEventArgs e);
-    public class OptionsLayoutBase
+    public partial class OptionsLayoutBase
     {
         public static OptionsLayoutBase FullLayout { get; } = new OptionsLayoutBase();
         public string LayoutVersion { get; set; } = "";
     }
-    public class OptionsColumnLayout
+    public partial class OptionsColumnLayout
     {
         public bool StoreAppearance { get; set; }
         public bool StoreAllOptions { get; set; }
@@ -342,7 +342,7 @@ namespace DevExpress.Utils
         public bool StoreLayout { get; set; } = true;
         public bool StoreVisualOptions { get; set; }
     }
-    public class OptionsLayoutGrid : OptionsLayoutBase
+    public partial class OptionsLayoutGrid : OptionsLayoutBase
     {
         public OptionsColumnLayout Columns { get; } = new OptionsColumnLayout();
         public bool StoreAllOptions { get; set; }
@@ -351,7 +351,7 @@ namespace DevExpress.Utils
         public bool StoreVisualOptions { get; set; } = true;
         public bool StoreFormatRules { get; set; }
     }
-    public class GraphicsCache : IDisposable
+    public partial class GraphicsCache : IDisposable
     {
         public GraphicsCache(Graphics g) { Graphics = g; }
         public GraphicsCache(PaintEventArgs e) { Graphics = e.Graphics; }
@@ -369,20 +369,20 @@ namespace DevExpress.Utils
         public void DrawLine(Pen p, Point a, Point b) => Graphics.DrawLine(p, a, b);
         public void Dispose() { }
     }
-    public class DXMouseEventArgs : MouseEventArgs
+    public partial class DXMouseEventArgs : MouseEventArgs
     {
         public DXMouseEventArgs(MouseButtons b, int clicks, int x, int y, int delta) : base(b, clicks, x, y, delta) { }
         public bool Handled { get; set; }
         public static DXMouseEventArgs GetMouseArgs(MouseEventArgs e) => e as DXMouseEventArgs ?? new DXMouseEventArgs(e.Button, e.Clicks, e.X, e.Y, e.Delta);
         public static DXMouseEventArgs GetMouseArgs(Control c, EventArgs e) { var p = c.PointToClient(Control.MousePosition); return new DXMouseEventArgs(Control.MouseButtons, 1, p.X, p.Y, 0); }
     }
-    public class ContextItemClickEventArgs : EventArgs
+    public partial class ContextItemClickEventArgs : EventArgs
     {
         public object Item { get; set; }
         public object DataItem { get; set; }
         public Rectangle ScreenBounds { get; set; }
     }
-    public static class ResourceImageHelper
+    public static partial class ResourceImageHelper
     {
         public static Image CreateImageFromResources(string name, System.Reflection.Assembly asm) => null;
     }
@@ -392,26 +392,26 @@ namespace DevExpress.Utils.Drawing
 {
     public enum ObjectState { Normal = 0, Hot = 1, Pressed = 2, Disabled = 4, Selected = 8 }
     public enum ImageLayoutMode { Default, TopLeft, TopCenter, TopRight, MiddleLeft, MiddleCenter, MiddleRight, BottomLeft, BottomCenter, BottomRight, Stretch, ZoomInside, ZoomOutside, StretchHorizontal, StretchVertical, Squeeze }
-    public class ObjectInfoArgs
+    public partial class ObjectInfoArgs
     {
         public Rectangle Bounds { get; set; }
         public ObjectState State { get; set; }
         public GraphicsCache Cache { get; set; }
         public Graphics Graphics => Cache?.Graphics;
     }
-    public class StyleObjectInfoArgs : ObjectInfoArgs { public AppearanceObject Appearance { get; set; } = new AppearanceObject(); }
-    public class HeaderObjectInfoArgs : StyleObjectInfoArgs { public string Caption { get; set; } public Rectangle CaptionRect { get; set; } }
-    public class GraphicsInfoArgs : EventArgs { public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } }
-    public class DrawElementInfo { public ObjectInfoArgs ElementInfo { get; set; } public Rectangle Bounds { get; set; } public bool Visible { get; set; } = true; }
-    public class ObjectPainter { public virtual void DrawObject(ObjectInfoArgs e) { } public virtual Rectangle CalcObjectMinBounds(ObjectInfoArgs e) => e.Bounds; }
-    public static class ObjectPainterHelper { public static void DrawObject(GraphicsCache cache, ObjectPainter p, ObjectInfoArgs e) { e.Cache = cache; p?.DrawObject(e); } }
+    public partial class StyleObjectInfoArgs : ObjectInfoArgs { public AppearanceObject Appearance { get; set; } = new AppearanceObject(); }
+    public partial class HeaderObjectInfoArgs : StyleObjectInfoArgs { public string Caption { get; set; } public Rectangle CaptionRect { get; set; } }
+    public partial class GraphicsInfoArgs : EventArgs { public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } }
+    public partial class DrawElementInfo { public ObjectInfoArgs ElementInfo { get; set; } public Rectangle Bounds { get; set; } public bool Visible { get; set; } = true; }
+    public partial class ObjectPainter { public virtual void DrawObject(ObjectInfoArgs e) { } public virtual Rectangle CalcObjectMinBounds(ObjectInfoArgs e) => e.Bounds; }
+    public static partial class ObjectPainterHelper { public static void DrawObject(GraphicsCache cache, ObjectPainter p, ObjectInfoArgs e) { e.Cache = cache; p?.DrawObject(e); } }
 }
 
 namespace DevExpress.Utils.Menu
 {
     public enum DXMenuItemPriority { Low, Normal, High }
     /// <summary>A popup-menu item; it is shown as a ToolStripMenuItem of a ContextMenuStrip and raises Click from it.</summary>
-    public class DXMenuItem
+    public partial class DXMenuItem
     {
         public DXMenuItem() { }
         public DXMenuItem(string caption) { Caption = caption; }
@@ -442,8 +442,8 @@ namespace DevExpress.Utils.Menu
             return t;
         }
     }
-    public class DXMenuItemImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public Size SvgImageSize { get; set; } }
-    public class DXMenuCheckItem : DXMenuItem
+    public partial class DXMenuItemImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public Size SvgImageSize { get; set; } }
+    public partial class DXMenuCheckItem : DXMenuItem
     {
         public DXMenuCheckItem() { }
         public DXMenuCheckItem(string caption) : base(caption) { }
@@ -454,13 +454,13 @@ namespace DevExpress.Utils.Menu
         public event EventHandler CheckedChanged;
         protected override void OnClick() { Checked = !Checked; base.OnClick(); }
     }
-    public class DXMenuItemCollection : List<DXMenuItem>
+    public partial class DXMenuItemCollection : List<DXMenuItem>
     {
         public new DXMenuItem Add(DXMenuItem item) { base.Add(item); return item; }
         public void AddRange(DXMenuItem[] items) => base.AddRange(items);
         public new void Remove(DXMenuItem item) => base.Remove(item);
     }
-    public class DXSubMenuItem : DXMenuItem
+    public partial class DXSubMenuItem : DXMenuItem
     {
         public DXSubMenuItem() { }
         public DXSubMenuItem(string caption) : base(caption) { }
@@ -476,7 +476,7 @@ namespace DevExpress.Utils.Menu
         }
     }
     public enum MenuViewType { Menu, RibbonMiniToolbar }
-    public class DXPopupMenu : DXSubMenuItem
+    public partial class DXPopupMenu : DXSubMenuItem
     {
         public DXPopupMenu() { }
         public DXPopupMenu(EventHandler beforePopup) : base("", beforePopup) { }
@@ -489,7 +489,7 @@ namespace DevExpress.Utils.Menu
         }
         public void ShowPopup(Control control, Point pos) { if (control != null && Items.Count > 0) ToContextMenuStrip().Show(control, pos); }
     }
-    public static class MenuManagerHelper
+    public static partial class MenuManagerHelper
     {
         public static IDXMenuManager GetMenuManager(object lookAndFeel, object control = null) => null;
         public static void ShowMenu(DXPopupMenu menu, object lookAndFeel, IDXMenuManager manager, Control control, Point pos) => menu?.ShowPopup(control, pos);

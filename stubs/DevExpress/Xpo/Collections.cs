@@ -14,7 +14,7 @@ using DevExpress.Xpo.Metadata;
 namespace DevExpress.Xpo
 {
     public enum XPCollectionChangedType { BeforeAdd, AfterAdd, BeforeRemove, AfterRemove }
-    public class XPCollectionChangedEventArgs : EventArgs
+    public partial class XPCollectionChangedEventArgs : EventArgs
     {
         public XPCollectionChangedEventArgs(XPCollectionChangedType type, object changedObject) : this(type, changedObject, -1) { }
         public XPCollectionChangedEventArgs(XPCollectionChangedType type, object changedObject, int newIndex) { CollectionChangedType = type; ChangedObject = changedObject; NewIndex = newIndex; }
@@ -23,7 +23,7 @@ namespace DevExpress.Xpo
     public delegate void XPCollectionChangedEventHandler(object sender, XPCollectionChangedEventArgs e);
     [Flags] public enum CollectionBindingBehavior { AllowNone = 0, AllowNew = 1, AllowRemove = 2, AllowNewAndRemove = 3 }
 
-    public abstract class XPBaseCollection : Component, IList, IBindingList, ITypedList, ISessionProvider, IXPClassInfoAndSessionProvider
+    public abstract partial class XPBaseCollection : Component, IList, IBindingList, ITypedList, ISessionProvider, IXPClassInfoAndSessionProvider
     {
         XPClassInfo IXPClassInfoProvider.ClassInfo => ObjectClassInfo;
         /// <summary>The members a grid shows by default for a class: its public persistent members and keys (no service fields).</summary>
@@ -167,7 +167,7 @@ namespace DevExpress.Xpo
         public void SuspendChangedEvents() { } public void ResumeChangedEvents() { }
     }
 
-    public class XPCollection : XPBaseCollection
+    public partial class XPCollection : XPBaseCollection
     {
         public XPCollection() { }
         public XPCollection(IContainer container) { container?.Add(this); }
@@ -201,7 +201,7 @@ namespace DevExpress.Xpo
         }
     }
 
-    public class XPCollection<T> : XPBaseCollection, IList<T>
+    public partial class XPCollection<T> : XPBaseCollection, IList<T>
     {
         public XPCollection() : this(XpoDefault.Session) { }
         public XPCollection(Session session) : base(session, session?.GetClassInfo(typeof(T))) { }
@@ -241,7 +241,7 @@ namespace DevExpress.Xpo
         public new T Object(int index) => (T)base.Object(index);
     }
 
-    public class ViewProperty
+    public partial class ViewProperty
     {
         public ViewProperty() { }
         public ViewProperty(string name, SortDirection sorting, string property, bool group, bool fetch) : this(name, sorting, CriteriaOperator.Parse(property), group, fetch) { }
@@ -254,12 +254,12 @@ namespace DevExpress.Xpo
         public bool Fetch { get; set; } = true;
     }
     public enum SortDirection { None, Ascending, Descending }
-    public class ViewPropertiesCollection : List<ViewProperty>
+    public partial class ViewPropertiesCollection : List<ViewProperty>
     {
         public ViewProperty this[string name] => this.FirstOrDefault(p => p.Name == name);
         public ViewProperty Add(string name, string property) { var p = new ViewProperty(name, SortDirection.None, property, false, true); Add(p); return p; }
     }
-    public class ViewRecord : ICustomTypeDescriptor
+    public partial class ViewRecord : ICustomTypeDescriptor
     {
         readonly XPView view; readonly object[] values;
         public ViewRecord(XPView view, object[] values) { this.view = view; this.values = values; }
@@ -295,7 +295,7 @@ namespace DevExpress.Xpo
         public override bool ShouldSerializeValue(object component) => false;
     }
 
-    public class XPView : Component, IList, ITypedList, IBindingList, ISessionProvider
+    public partial class XPView : Component, IList, ITypedList, IBindingList, ISessionProvider
     {
         List<ViewRecord> records; XPClassInfo classInfo; CriteriaOperator criteria;
         public XPView() { }
@@ -362,8 +362,8 @@ namespace DevExpress.Xpo
     }
 
     /// <summary>LINQ over the persistent objects of T: loads them through the session and evaluates in memory.</summary>
-    public class XPQueryBase { protected readonly Session session; protected XPQueryBase(Session session) { this.session = session; } public Session Session => session; }
-    public class XPQuery<T> : XPQueryBase, IEnumerable<T>
+    public partial class XPQueryBase { protected readonly Session session; protected XPQueryBase(Session session) { this.session = session; } public Session Session => session; }
+    public partial class XPQuery<T> : XPQueryBase, IEnumerable<T>
     {
         readonly bool inTransaction;
         public XPQuery(Session session) : base(session) { }
@@ -381,7 +381,7 @@ namespace DevExpress.Xpo
         public static XPQuery<T> TransformExpression(Session session, CriteriaOperator criteria) => new XPQuery<T>(session);
     }
 
-    public static class XpoDefault
+    public static partial class XpoDefault
     {
         static XPDictionary dictionary;
         public static IDataLayer DataLayer { get; set; }
@@ -413,7 +413,7 @@ namespace DevExpress.Xpo
 
 namespace DevExpress.Xpo.Helpers
 {
-    public class XPCollectionHelper
+    public partial class XPCollectionHelper
     {
         readonly XPBaseCollection owner;
         public XPCollectionHelper() { }

@@ -16,7 +16,7 @@ using DevExpress.Xpo.DB.Helpers;
 
 namespace DevExpress.Xpo.DB
 {
-    public abstract class DataStoreBase : IDataStore
+    public abstract partial class DataStoreBase : IDataStore
     {
         public const string XpoProviderTypeParameterName = "XpoProvider";
         static readonly Dictionary<string, DataStoreCreationFromStringDelegate> fromString = new Dictionary<string, DataStoreCreationFromStringDelegate>(StringComparer.OrdinalIgnoreCase);
@@ -57,7 +57,7 @@ namespace DevExpress.Xpo.DB
         public abstract ModificationResult ModifyData(params ModificationStatement[] dmlStatements);
     }
 
-    public static class ConnectionStringParser
+    public static partial class ConnectionStringParser
     {
         public static string Get(string cs, string key)
         {
@@ -74,7 +74,7 @@ namespace DevExpress.Xpo.DB
         }
     }
 
-    public abstract class ConnectionProviderSql : DataStoreBase, ISqlDataStore, ICommandChannel, ISqlGeneratorFormatter, ISqlGeneratorFormatterSupportSkipTake, IDataStoreSchemaExplorer, IDbConnectionHolder, IDisposable
+    public abstract partial class ConnectionProviderSql : DataStoreBase, ISqlDataStore, ICommandChannel, ISqlGeneratorFormatter, ISqlGeneratorFormatterSupportSkipTake, IDataStoreSchemaExplorer, IDbConnectionHolder, IDisposable
     {
         readonly AutoCreateOption autoCreateOption;
         protected IDbTransaction Transaction;
@@ -526,7 +526,7 @@ namespace DevExpress.Xpo.DB
         }
     }
 
-    public class SQLiteConnectionProvider : ConnectionProviderSql
+    public partial class SQLiteConnectionProvider : ConnectionProviderSql
     {
         public const string XpoProviderTypeString = "SQLite";
         public SQLiteConnectionProvider(IDbConnection connection, AutoCreateOption autoCreateOption) : base(connection, autoCreateOption) { }
@@ -646,7 +646,7 @@ namespace DevExpress.Xpo.DB
         }
     }
 
-    public class MySqlConnectionProvider : ConnectionProviderSql
+    public partial class MySqlConnectionProvider : ConnectionProviderSql
     {
         public const string XpoProviderTypeString = "MySql";
         public MySqlConnectionProvider(IDbConnection connection, AutoCreateOption autoCreateOption) : base(connection, autoCreateOption) { }
@@ -740,7 +740,7 @@ namespace DevExpress.Xpo.DB
         }
     }
 
-    public class PostgreSqlConnectionProvider : ConnectionProviderSql
+    public partial class PostgreSqlConnectionProvider : ConnectionProviderSql
     {
         public const string XpoProviderTypeString = "Postgres";
         public PostgreSqlConnectionProvider(IDbConnection connection, AutoCreateOption autoCreateOption) : base(connection, autoCreateOption) { }
@@ -808,7 +808,7 @@ namespace DevExpress.Xpo.DB
         public override DBTable[] GetStorageTables(params string[] tables) => MySqlConnectionProvider.InformationSchemaTables(this, tables, "current_schema()", null);
     }
 
-    public class MSSqlConnectionProvider : ConnectionProviderSql
+    public partial class MSSqlConnectionProvider : ConnectionProviderSql
     {
         public const string XpoProviderTypeString = "MSSqlServer";
         public MSSqlConnectionProvider(IDbConnection connection, AutoCreateOption autoCreateOption) : base(connection, autoCreateOption) { }
@@ -856,7 +856,7 @@ namespace DevExpress.Xpo.DB
     }
 
     /// <summary>A provider whose database server is not to be had on this machine: every use says so.</summary>
-    public abstract class UnavailableServerProvider : ConnectionProviderSql
+    public abstract partial class UnavailableServerProvider : ConnectionProviderSql
     {
         protected UnavailableServerProvider(IDbConnection connection, AutoCreateOption autoCreateOption) : base(connection, autoCreateOption) { }
         protected abstract string ServerName { get; }
@@ -866,7 +866,7 @@ namespace DevExpress.Xpo.DB
         public override DBTable[] GetStorageTables(params string[] tables) => throw NotHere();
     }
     public enum FirebirdServerType { Server = 0, Embedded = 1 }
-    public class FirebirdConnectionProvider : UnavailableServerProvider
+    public partial class FirebirdConnectionProvider : UnavailableServerProvider
     {
         public const string XpoProviderTypeString = "Firebird";
         public FirebirdConnectionProvider(IDbConnection connection, AutoCreateOption autoCreateOption) : base(connection, autoCreateOption) { }
@@ -882,7 +882,7 @@ namespace DevExpress.Xpo.DB
         }
         public static void Register() { RegisterDataStoreProvider(XpoProviderTypeString, CreateProviderFromString); }
     }
-    public class AccessConnectionProvider : UnavailableServerProvider
+    public partial class AccessConnectionProvider : UnavailableServerProvider
     {
         public const string XpoProviderTypeString = "MSAccess";
         public AccessConnectionProvider(IDbConnection connection, AutoCreateOption autoCreateOption) : base(connection, autoCreateOption) { }
@@ -890,7 +890,7 @@ namespace DevExpress.Xpo.DB
         public static string GetConnectionString(string database) => XpoProviderTypeParameterName + "=" + XpoProviderTypeString + ";Provider=Microsoft.Jet.OLEDB.4.0;Mode=Share Deny None;data source=" + database + ";";
         public static string GetConnectionString(string database, string userId, string password) => GetConnectionString(database) + "user id=" + userId + ";password=" + password + ";";
     }
-    public class MSSqlCEConnectionProvider : UnavailableServerProvider
+    public partial class MSSqlCEConnectionProvider : UnavailableServerProvider
     {
         public const string XpoProviderTypeString = "MSSqlServerCE";
         public MSSqlCEConnectionProvider(IDbConnection connection, AutoCreateOption autoCreateOption) : base(connection, autoCreateOption) { }
@@ -899,7 +899,7 @@ namespace DevExpress.Xpo.DB
         public static string GetConnectionString(string database, string password) => GetConnectionString(database) + ";Password=" + password;
     }
     /// <summary>XPO's XML/in-memory store: not carried by the stand-in; use says so.</summary>
-    public class InMemoryDataStore : DataStoreBase
+    public partial class InMemoryDataStore : DataStoreBase
     {
         public const string XpoProviderTypeString = "InMemoryDataStore";
         readonly AutoCreateOption option;

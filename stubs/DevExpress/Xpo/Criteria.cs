@@ -40,7 +40,7 @@ namespace DevExpress.Data.Filtering
 
     /// <summary>Base of every node of a criteria tree.</summary>
     [Serializable]
-    public abstract class CriteriaOperator
+    public abstract partial class CriteriaOperator
     {
         public static CriteriaOperator Parse(string criteria, params object[] parameters)
         {
@@ -91,7 +91,7 @@ namespace DevExpress.Data.Filtering
     }
 
     [Serializable]
-    public class OperandProperty : CriteriaOperator
+    public partial class OperandProperty : CriteriaOperator
     {
         public string PropertyName { get; set; }
         public OperandProperty() { }
@@ -101,16 +101,16 @@ namespace DevExpress.Data.Filtering
     }
 
     [Serializable]
-    public class OperandValue : CriteriaOperator
+    public partial class OperandValue : CriteriaOperator
     {
         public virtual object Value { get; set; }
         public OperandValue() { }
         public OperandValue(object value) { Value = value; }
     }
     [Serializable]
-    public class ConstantValue : OperandValue { public ConstantValue() { } public ConstantValue(object value) : base(value) { } }
+    public partial class ConstantValue : OperandValue { public ConstantValue() { } public ConstantValue(object value) : base(value) { } }
     [Serializable]
-    public class OperandParameter : OperandValue
+    public partial class OperandParameter : OperandValue
     {
         public string ParameterName { get; set; }
         public OperandParameter() { }
@@ -119,7 +119,7 @@ namespace DevExpress.Data.Filtering
     }
 
     [Serializable]
-    public class BinaryOperator : CriteriaOperator
+    public partial class BinaryOperator : CriteriaOperator
     {
         public CriteriaOperator LeftOperand { get; set; }
         public CriteriaOperator RightOperand { get; set; }
@@ -140,7 +140,7 @@ namespace DevExpress.Data.Filtering
     }
 
     [Serializable]
-    public class UnaryOperator : CriteriaOperator
+    public partial class UnaryOperator : CriteriaOperator
     {
         public CriteriaOperator Operand { get; set; }
         public UnaryOperatorType OperatorType { get; set; }
@@ -150,20 +150,20 @@ namespace DevExpress.Data.Filtering
         internal override IEnumerable<CriteriaOperator> Children() { yield return Operand; }
     }
     [Serializable]
-    public class NotOperator : UnaryOperator
+    public partial class NotOperator : UnaryOperator
     {
         public NotOperator() : base(UnaryOperatorType.Not, (CriteriaOperator)null) { }
         public NotOperator(CriteriaOperator operand) : base(UnaryOperatorType.Not, operand) { }
     }
     [Serializable]
-    public class NullOperator : UnaryOperator
+    public partial class NullOperator : UnaryOperator
     {
         public NullOperator() : base(UnaryOperatorType.IsNull, (CriteriaOperator)null) { }
         public NullOperator(CriteriaOperator operand) : base(UnaryOperatorType.IsNull, operand) { }
         public NullOperator(string propertyName) : base(UnaryOperatorType.IsNull, propertyName) { }
     }
 
-    public class CriteriaOperatorCollection : List<CriteriaOperator>
+    public partial class CriteriaOperatorCollection : List<CriteriaOperator>
     {
         public CriteriaOperatorCollection() { }
         public CriteriaOperatorCollection(int capacity) : base(capacity) { }
@@ -171,7 +171,7 @@ namespace DevExpress.Data.Filtering
     }
 
     [Serializable]
-    public class GroupOperator : CriteriaOperator
+    public partial class GroupOperator : CriteriaOperator
     {
         public GroupOperatorType OperatorType { get; set; }
         public CriteriaOperatorCollection Operands { get; } = new CriteriaOperatorCollection();
@@ -201,7 +201,7 @@ namespace DevExpress.Data.Filtering
     }
 
     [Serializable]
-    public class InOperator : CriteriaOperator
+    public partial class InOperator : CriteriaOperator
     {
         public CriteriaOperator LeftOperand { get; set; }
         public CriteriaOperatorCollection Operands { get; } = new CriteriaOperatorCollection();
@@ -215,7 +215,7 @@ namespace DevExpress.Data.Filtering
     }
 
     [Serializable]
-    public class BetweenOperator : CriteriaOperator
+    public partial class BetweenOperator : CriteriaOperator
     {
         public CriteriaOperator TestExpression { get; set; }
         public CriteriaOperator BeginExpression { get; set; }
@@ -227,7 +227,7 @@ namespace DevExpress.Data.Filtering
     }
 
     [Serializable]
-    public class FunctionOperator : CriteriaOperator
+    public partial class FunctionOperator : CriteriaOperator
     {
         public FunctionOperatorType OperatorType { get; set; }
         public CriteriaOperatorCollection Operands { get; } = new CriteriaOperatorCollection();
@@ -239,7 +239,7 @@ namespace DevExpress.Data.Filtering
     }
 
     [Serializable]
-    public class AggregateOperand : CriteriaOperator
+    public partial class AggregateOperand : CriteriaOperator
     {
         public OperandProperty CollectionProperty { get; set; }
         public CriteriaOperator AggregatedExpression { get; set; }
@@ -264,7 +264,7 @@ namespace DevExpress.Data.Filtering
     }
 
     [Serializable]
-    public class JoinOperand : CriteriaOperator
+    public partial class JoinOperand : CriteriaOperator
     {
         public string JoinTypeName { get; set; }
         public CriteriaOperator Condition { get; set; }
@@ -277,13 +277,13 @@ namespace DevExpress.Data.Filtering
         internal override IEnumerable<CriteriaOperator> Children() { yield return Condition; yield return AggregatedExpression; }
     }
 
-    public class CriteriaParserException : Exception
+    public partial class CriteriaParserException : Exception
     {
         public CriteriaParserException(string message) : base(message) { }
     }
 
     /// <summary>Writes a criteria tree back in the criteria language (values inline).</summary>
-    internal static class CriteriaWriter
+    internal static partial class CriteriaWriter
     {
         public static string Write(CriteriaOperator op)
         {

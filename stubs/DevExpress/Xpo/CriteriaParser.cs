@@ -9,7 +9,7 @@ using System.Text;
 
 namespace DevExpress.Data.Filtering
 {
-    internal sealed class CriteriaParser
+    internal sealed partial class CriteriaParser
     {
         enum K { End, Ident, Prop, Str, Num, Date, Guid, Param, Op, LPar, RPar, Comma, LBr, RBr, Dot }
         struct Tok { public K Kind; public string Text; public object Value; }

@@ -15,7 +15,7 @@ namespace DevExpress.Xpo.DB
     public enum SortingDirection { Ascending, Descending }
 
     [Serializable]
-    public class DBColumn
+    public partial class DBColumn
     {
         public string Name; public DBColumnType ColumnType; public int Size; public bool IsKey; public bool IsIdentity; public string DBTypeName; public bool IsNullable = true; public object DefaultValue;
         public DBColumn() { }
@@ -79,16 +79,16 @@ namespace DevExpress.Xpo.DB
     }
 
     [Serializable]
-    public class DBIndex
+    public partial class DBIndex
     {
         public string Name; public System.Collections.Specialized.StringCollection Columns = new System.Collections.Specialized.StringCollection(); public bool IsUnique;
         public DBIndex() { }
         public DBIndex(ICollection columns, bool isUnique) { foreach (string c in columns) Columns.Add(c); IsUnique = isUnique; }
         public DBIndex(string name, ICollection columns, bool isUnique) : this(columns, isUnique) { Name = name; }
     }
-    [Serializable] public class DBPrimaryKey : DBIndex { public DBPrimaryKey() { IsUnique = true; } public DBPrimaryKey(ICollection columns) : base(columns, true) { } public DBPrimaryKey(string name, ICollection columns) : base(name, columns, true) { } }
+    [Serializable] public partial class DBPrimaryKey : DBIndex { public DBPrimaryKey() { IsUnique = true; } public DBPrimaryKey(ICollection columns) : base(columns, true) { } public DBPrimaryKey(string name, ICollection columns) : base(name, columns, true) { } }
     [Serializable]
-    public class DBForeignKey : DBIndex
+    public partial class DBForeignKey : DBIndex
     {
         public string PrimaryKeyTable; public System.Collections.Specialized.StringCollection PrimaryKeyTableKeyColumns = new System.Collections.Specialized.StringCollection();
         public DBForeignKey() { }
@@ -96,7 +96,7 @@ namespace DevExpress.Xpo.DB
     }
 
     [Serializable]
-    public class DBTable
+    public partial class DBTable
     {
         public string Name; public List<DBColumn> Columns = new List<DBColumn>(); public List<DBIndex> Indexes = new List<DBIndex>();
         public List<DBForeignKey> ForeignKeys = new List<DBForeignKey>(); public DBPrimaryKey PrimaryKey; public bool IsView;
@@ -112,22 +112,22 @@ namespace DevExpress.Xpo.DB
     }
 
     /// <summary>A table reference in a statement, with its alias and the joins hanging from it.</summary>
-    public class JoinNode
+    public partial class JoinNode
     {
         public string TableName; public string Alias; public JoinType Type; public CriteriaOperator Condition; public List<JoinNode> SubNodes = new List<JoinNode>();
         public DBTable Table { get => new DBTable(TableName); set => TableName = value?.Name; }
         public JoinNode() { }
         public JoinNode(DBTable table, string alias, JoinType type) { TableName = table?.Name; Alias = alias; Type = type; }
     }
-    public abstract class BaseStatement : JoinNode
+    public abstract partial class BaseStatement : JoinNode
     {
         public CriteriaOperatorCollection Operands = new CriteriaOperatorCollection();
         protected BaseStatement() { }
         protected BaseStatement(DBTable table, string alias) : base(table, alias, JoinType.Inner) { }
     }
-    public class SortingColumn { public CriteriaOperator Property; public SortingDirection Direction; public SortingColumn(CriteriaOperator p, SortingDirection d) { Property = p; Direction = d; } }
-    public class QuerySortingCollection : List<SortingColumn> { }
-    public class SelectStatement : BaseStatement
+    public partial class SortingColumn { public CriteriaOperator Property; public SortingDirection Direction; public SortingColumn(CriteriaOperator p, SortingDirection d) { Property = p; Direction = d; } }
+    public partial class QuerySortingCollection : List<SortingColumn> { }
+    public partial class SelectStatement : BaseStatement
     {
         public QuerySortingCollection SortProperties = new QuerySortingCollection();
         public CriteriaOperatorCollection GroupProperties = new CriteriaOperatorCollection(); public CriteriaOperator GroupCondition;
@@ -135,27 +135,27 @@ namespace DevExpress.Xpo.DB
         public SelectStatement() { }
         public SelectStatement(DBTable table, string alias) : base(table, alias) { }
     }
-    public class QueryParameterCollection : List<OperandValue>
+    public partial class QueryParameterCollection : List<OperandValue>
     {
         public QueryParameterCollection() { }
         public QueryParameterCollection(params OperandValue[] items) : base(items) { }
     }
-    public abstract class ModificationStatement : BaseStatement
+    public abstract partial class ModificationStatement : BaseStatement
     {
         public QueryParameterCollection Parameters = new QueryParameterCollection(); public int RecordsAffected;
         protected ModificationStatement() { }
         protected ModificationStatement(DBTable table, string alias) : base(table, alias) { }
     }
-    public class InsertStatement : ModificationStatement
+    public partial class InsertStatement : ModificationStatement
     {
         public ParameterValue IdentityParameter; public string IdentityColumn; public DBColumnType IdentityColumnType;
         public InsertStatement() { } public InsertStatement(DBTable table, string alias) : base(table, alias) { }
     }
-    public class UpdateStatement : ModificationStatement { public UpdateStatement() { } public UpdateStatement(DBTable table, string alias) : base(table, alias) { } }
-    public class DeleteStatement : ModificationStatement { public DeleteStatement() { } public DeleteStatement(DBTable table, string alias) : base(table, alias) { } }
+    public partial class UpdateStatement : ModificationStatement { public UpdateStatement() { } public UpdateStatement(DBTable table, string alias) : base(table, alias) { } }
+    public partial class DeleteStatement : ModificationStatement { public DeleteStatement() { } public DeleteStatement(DBTable table, string alias) : base(table, alias) { } }
 
     /// <summary>A column of a table in a statement (NodeAlias names the joined table).</summary>
-    public class QueryOperand : CriteriaOperator
+    public partial class QueryOperand : CriteriaOperator
     {
         public string ColumnName; public string NodeAlias; public DBColumnType ColumnType;
         public QueryOperand() { }
@@ -164,22 +164,22 @@ namespace DevExpress.Xpo.DB
         public QueryOperand(DBColumn column, string nodeAlias) : this(column.Name, nodeAlias, column.ColumnType) { }
         public override string ToString() => (NodeAlias == null ? "" : NodeAlias + ".") + ColumnName;
     }
-    public class ParameterValue : OperandValue
+    public partial class ParameterValue : OperandValue
     {
         public int Tag; public DBColumnType DBType; public string DBTypeName; public int Size;
         public ParameterValue() { } public ParameterValue(int tag) { Tag = tag; }
     }
     /// <summary>A correlated subquery (collection aggregate) inside a statement's criteria.</summary>
-    public class QuerySubQueryContainer : CriteriaOperator
+    public partial class QuerySubQueryContainer : CriteriaOperator
     {
         public BaseStatement Node; public CriteriaOperator AggregateProperty; public Aggregate AggregateFunction;
         public QuerySubQueryContainer() { }
         public QuerySubQueryContainer(BaseStatement node, CriteriaOperator aggregateProperty, Aggregate aggregateFunction) { Node = node; AggregateProperty = aggregateProperty; AggregateFunction = aggregateFunction; }
     }
 
-    [Serializable] public class SelectStatementResultRow { public object[] Values; public SelectStatementResultRow() { } public SelectStatementResultRow(object[] values) { Values = values; } }
+    [Serializable] public partial class SelectStatementResultRow { public object[] Values; public SelectStatementResultRow() { } public SelectStatementResultRow(object[] values) { Values = values; } }
     [Serializable]
-    public class SelectStatementResult
+    public partial class SelectStatementResult
     {
         public SelectStatementResultRow[] Rows = new SelectStatementResultRow[0];
         public SelectStatementResult() { }
@@ -187,14 +187,14 @@ namespace DevExpress.Xpo.DB
         public SelectStatementResult(ICollection rows) { Rows = rows.Cast<object>().Select(r => r as SelectStatementResultRow ?? new SelectStatementResultRow((object[])r)).ToArray(); }
     }
     [Serializable]
-    public class SelectedData
+    public partial class SelectedData
     {
         public SelectStatementResult[] ResultSet;
         public SelectedData() { ResultSet = new SelectStatementResult[0]; }
         public SelectedData(params SelectStatementResult[] resultSet) { ResultSet = resultSet ?? new SelectStatementResult[0]; }
     }
     [Serializable]
-    public class ModificationResult
+    public partial class ModificationResult
     {
         public ParameterValue[] Identities = new ParameterValue[0];
         public ModificationResult() { }
@@ -220,7 +220,7 @@ namespace DevExpress.Xpo.DB
     public delegate IDataStore DataStoreCreationFromStringDelegate(string connectionString, AutoCreateOption autoCreateOption, out IDisposable[] objectsToDisposeOnDisconnect);
     public delegate IDataStore DataStoreCreationFromConnectionDelegate(System.Data.IDbConnection connection, AutoCreateOption autoCreateOption);
 
-    public static class CommandChannelHelper
+    public static partial class CommandChannelHelper
     {
         public const string ExplicitBeginTransaction = "DevExpress.Xpo.DB.ExplicitBeginTransaction";
         public const string ExplicitCommitTransaction = "DevExpress.Xpo.DB.ExplicitCommitTransaction";
@@ -235,7 +235,7 @@ namespace DevExpress.Xpo.DB
         public const string ExecuteStoredProcedure = "DevExpress.Xpo.DB.ExecuteStoredProcedure";
     }
     /// <summary>SQL text with its parameters, handed from the command channel to a data store.</summary>
-    public class SqlQueryArgs
+    public partial class SqlQueryArgs
     {
         public string Sql; public QueryParameterCollection Parameters; public string[] ParameterNames;
         public SqlQueryArgs(string sql, QueryParameterCollection parameters, string[] names) { Sql = sql; Parameters = parameters ?? new QueryParameterCollection(); ParameterNames = names; }
@@ -243,11 +243,11 @@ namespace DevExpress.Xpo.DB
 
     namespace Exceptions
     {
-        public class SchemaCorrectionNeededException : Exception { public SchemaCorrectionNeededException(string message) : base(message) { } public SchemaCorrectionNeededException(string sql, Exception inner) : base(sql, inner) { } }
-        public class UnableToOpenDatabaseException : Exception { public UnableToOpenDatabaseException(string connectionString, Exception inner) : base("Unable to open database: " + inner?.Message, inner) { } }
-        public class SqlExecutionErrorException : Exception { public string Sql; public SqlExecutionErrorException(string sql, string parameters, Exception inner) : base((inner?.Message ?? "SQL error") + Environment.NewLine + "SQL: " + sql + (string.IsNullOrEmpty(parameters) ? "" : Environment.NewLine + "Parameters: " + parameters), inner) { Sql = sql; } }
-        public class CannotLoadObjectsException : Exception { public CannotLoadObjectsException(string message) : base(message) { } }
-        public class ConstraintViolationException : SqlExecutionErrorException { public ConstraintViolationException(string sql, string parameters, Exception inner) : base(sql, parameters, inner) { } }
-        public class LockingException : Exception { public LockingException() : base("Cannot persist the object. It was modified or deleted (purged) by another application.") { } public LockingException(string message) : base(message) { } }
+        public partial class SchemaCorrectionNeededException : Exception { public SchemaCorrectionNeededException(string message) : base(message) { } public SchemaCorrectionNeededException(string sql, Exception inner) : base(sql, inner) { } }
+        public partial class UnableToOpenDatabaseException : Exception { public UnableToOpenDatabaseException(string connectionString, Exception inner) : base("Unable to open database: " + inner?.Message, inner) { } }
+        public partial class SqlExecutionErrorException : Exception { public string Sql; public SqlExecutionErrorException(string sql, string parameters, Exception inner) : base((inner?.Message ?? "SQL error") + Environment.NewLine + "SQL: " + sql + (string.IsNullOrEmpty(parameters) ? "" : Environment.NewLine + "Parameters: " + parameters), inner) { Sql = sql; } }
+        public partial class CannotLoadObjectsException : Exception { public CannotLoadObjectsException(string message) : base(message) { } }
+        public partial class ConstraintViolationException : SqlExecutionErrorException { public ConstraintViolationException(string sql, string parameters, Exception inner) : base(sql, parameters, inner) { } }
+        public partial class LockingException : Exception { public LockingException() : base("Cannot persist the object. It was modified or deleted (purged) by another application.") { } public LockingException(string message) : base(message) { } }
     }
 }

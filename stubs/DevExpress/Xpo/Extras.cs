@@ -15,7 +15,7 @@ using DevExpress.Xpo.Metadata;
 namespace DevExpress.Xpo.DB
 {
     /// <summary>Wraps a data store so calls reach it one at a time.</summary>
-    public class STASafeDataStore : IDataStore, ICommandChannel, IDisposable
+    public partial class STASafeDataStore : IDataStore, ICommandChannel, IDisposable
     {
         readonly IDataStore inner; readonly object sync = new object();
         public STASafeDataStore(IDataStore dataStore) { inner = dataStore; }
@@ -30,7 +30,7 @@ namespace DevExpress.Xpo.DB
 }
 namespace DevExpress.Xpo.DB.Exceptions
 {
-    public class UnableToCreateDBObjectException : Exception
+    public partial class UnableToCreateDBObjectException : Exception
     {
         public UnableToCreateDBObjectException(string objectTypeName, string objectName, string parentObjectName, Exception innerException)
             : base("Unable to create " + objectTypeName + " '" + objectName + "'" + (string.IsNullOrEmpty(parentObjectName) ? "" : " for '" + parentObjectName + "'") + ": " + innerException?.Message, innerException)
@@ -43,7 +43,7 @@ namespace DevExpress.Xpo
 {
     public delegate object ProcessReferenceHandler(object theObject, XPMemberInfo member);
 
-    public static class SessionExtensions
+    public static partial class SessionExtensions
     {
         /// <summary>Sets the members assigned in the expression (New T With {.A = x}) on every stored row of T the criteria selects, in one UPDATE.</summary>
         public static int Update<T>(this Session session, Expression<Func<T>> evaluator, CriteriaOperator criteria)
@@ -73,7 +73,7 @@ namespace DevExpress.Xpo
 
 namespace DevExpress.Data.Filtering.Helpers
 {
-    public static class EvalHelpers
+    public static partial class EvalHelpers
     {
         /// <summary>Compares two values the way criteria do (numbers by value, strings optionally without case).</summary>
         public static int CompareObjects(object left, object right, bool isEqualityCompare, bool caseSensitive, IComparer customComparer)
@@ -98,7 +98,7 @@ namespace DevExpress.Data.Filtering.Helpers
 namespace DevExpress.Data
 {
     /// <summary>One sort key of a server-mode source: an expression and its direction.</summary>
-    public class ServerModeOrderDescriptor
+    public partial class ServerModeOrderDescriptor
     {
         public ServerModeOrderDescriptor(CriteriaOperator sortExpression, bool isDesc) { SortExpression = sortExpression; IsDesc = isDesc; }
         public CriteriaOperator SortExpression { get; }
@@ -110,7 +110,7 @@ namespace DevExpress.Data
 }
 namespace DevExpress.Data.Helpers
 {
-    public static class ServerModeCore
+    public static partial class ServerModeCore
     {
         /// <summary>Reads "expr [ASC|DESC];expr ..." (also comma-separated) into sort descriptors.</summary>
         public static ServerModeOrderDescriptor[] GetSortingDescriptors(string sortString)

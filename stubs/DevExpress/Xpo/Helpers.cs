@@ -16,12 +16,12 @@ namespace DevExpress.Xpo.Helpers
     public delegate void AsyncLoadObjectsCallback(ICollection[] result, Exception ex);
     public interface ISessionProvider { Session Session { get; } }
 
-    public static class PersistentKeyHelper
+    public static partial class PersistentKeyHelper
     {
         public static object TryGetKey(object v) => v is PersistentBase pb && pb.Session != null ? pb.Session.GetKeyValue(pb) : (v is PersistentBase pb2 ? pb2.ClassInfo.KeyProperty?.GetValue(pb2) : null);
     }
 
-    public sealed class CriteriaToStatement
+    public sealed partial class CriteriaToStatement
     {
         readonly Session session; readonly XPClassInfo root; readonly string alias; readonly CriteriaToStatement parent;
         readonly Dictionary<string, Tuple<XPClassInfo, string>> joins = new Dictionary<string, Tuple<XPClassInfo, string>>();
@@ -161,7 +161,7 @@ namespace DevExpress.Xpo.Helpers
     }
 
     /// <summary>Evaluates criteria against objects in memory (used where XPO filters loaded objects).</summary>
-    public class ObjectEvaluator
+    public partial class ObjectEvaluator
     {
         readonly Session session;
         public ObjectEvaluator(Session session) { this.session = session; }
@@ -337,7 +337,7 @@ namespace DevExpress.Xpo.Helpers
     }
 
     /// <summary>Turns simple lambda predicates (member comparisons joined by &amp;&amp;/||) into criteria.</summary>
-    internal static class LambdaToCriteria
+    internal static partial class LambdaToCriteria
     {
         public static CriteriaOperator Convert(Expression e)
         {
@@ -385,13 +385,13 @@ namespace DevExpress.Xpo.Helpers
     public interface IXPClassInfoProvider : IXPDictionaryProvider { XPClassInfo ClassInfo { get; } }
     public interface IXPClassInfoAndSessionProvider : IXPClassInfoProvider, ISessionProvider { }
 
-    public static class StringListHelper
+    public static partial class StringListHelper
     {
         public static string DelimitedText(System.Collections.IEnumerable list, string delimiter) => string.Join(delimiter, list.Cast<object>());
     }
 
     /// <summary>Reads one member path (e.g. "Skupina.Nazov") of a persistent class as a grid column.</summary>
-    public class XPPropertyDescriptorBase : PropertyDescriptor
+    public partial class XPPropertyDescriptorBase : PropertyDescriptor
     {
         readonly XPClassInfo classInfo; readonly MemberInfoCollection path;
         public XPPropertyDescriptorBase(XPClassInfo classInfo, string name) : base(name, null)
@@ -417,7 +417,7 @@ namespace DevExpress.Xpo.Helpers
     }
 
     /// <summary>The columns of a persistent class; Find with create adds a column for a member path.</summary>
-    public class XPPropertyDescriptorCollection : PropertyDescriptorCollection
+    public partial class XPPropertyDescriptorCollection : PropertyDescriptorCollection
     {
         readonly XPClassInfo classInfo;
         public XPPropertyDescriptorCollection(Session session, XPClassInfo classInfo) : this(session, classInfo, new PropertyDescriptor[0]) { }

@@ -10,7 +10,7 @@ using DevExpress.Xpo.DB;
 
 namespace DevExpress.Xpo.Metadata
 {
-    public abstract class XPDictionary
+    public abstract partial class XPDictionary
     {
         /// <summary>Custom criteria functions registered for this dictionary (none are registered here).</summary>
         public System.Collections.ICollection CustomFunctionOperators { get; } = new List<object>();
@@ -74,9 +74,9 @@ namespace DevExpress.Xpo.Metadata
         }
         public XPClassInfo[] GetClassInfos(params Type[] types) => types.Select(GetClassInfo).ToArray();
     }
-    public class ReflectionDictionary : XPDictionary { }
+    public partial class ReflectionDictionary : XPDictionary { }
 
-    public class MemberInfoCollection : List<XPMemberInfo>
+    public partial class MemberInfoCollection : List<XPMemberInfo>
     {
         public MemberInfoCollection() { }
         public MemberInfoCollection(XPClassInfo owner) { }
@@ -108,7 +108,7 @@ namespace DevExpress.Xpo.Metadata
         }
     }
 
-    public abstract class XPTypeInfo
+    public abstract partial class XPTypeInfo
     {
         protected readonly List<Attribute> attributes = new List<Attribute>();
         public IEnumerable<Attribute> Attributes => attributes;
@@ -121,7 +121,7 @@ namespace DevExpress.Xpo.Metadata
         public void RemoveAttribute(Type attributeType) { attributes.RemoveAll(a => attributeType.IsInstanceOfType(a)); }
     }
 
-    public abstract class XPClassInfo : XPTypeInfo
+    public abstract partial class XPClassInfo : XPTypeInfo
     {
         internal static bool IsPersistentCapable(Type t) => t != null && t.IsClass && typeof(IXPSimpleObject).IsAssignableFrom(t) && !t.IsGenericTypeDefinition;
         internal static bool IsFrameworkBase(Type t) => t == typeof(PersistentBase) || t == typeof(XPBaseObject) || t == typeof(XPCustomObject) || t == typeof(XPObject) || t == typeof(XPLiteObject) || t == typeof(object);
@@ -202,7 +202,7 @@ namespace DevExpress.Xpo.Metadata
             => CreateMember(propertyName, propertyType, attributes.Concat(new Attribute[] { new PersistentAliasAttribute(aliasExpression) }).ToArray());
     }
 
-    public sealed class ReflectionClassInfo : XPClassInfo
+    public sealed partial class ReflectionClassInfo : XPClassInfo
     {
         readonly Type type;
         internal ReflectionClassInfo(Type type, XPDictionary dictionary) { this.type = type; Dictionary = dictionary; }
@@ -278,7 +278,7 @@ namespace DevExpress.Xpo.Metadata
         }
     }
 
-    public abstract class XPMemberInfo : XPTypeInfo
+    public abstract partial class XPMemberInfo : XPTypeInfo
     {
         protected XPMemberInfo(XPClassInfo owner) { Owner = owner; }
         protected XPMemberInfo(XPClassInfo owner, bool isPersistent) { Owner = owner; IsPersistent = isPersistent; }
@@ -363,7 +363,7 @@ namespace DevExpress.Xpo.Metadata
         }
     }
 
-    public sealed class ReflectionPropertyInfo : XPMemberInfo
+    public sealed partial class ReflectionPropertyInfo : XPMemberInfo
     {
         readonly PropertyInfo prop; readonly FieldInfo fld;
         ReflectionPropertyInfo(XPClassInfo owner, PropertyInfo p, FieldInfo f) : base(owner) { prop = p; fld = f; }
@@ -402,7 +402,7 @@ namespace DevExpress.Xpo.Metadata
 namespace DevExpress.Xpo.Metadata.Helpers
 {
     /// <summary>A member XPO adds for its own bookkeeping (lock counter, deletion mark, object type).</summary>
-    public abstract class ServiceField : XPMemberInfo
+    public abstract partial class ServiceField : XPMemberInfo
     {
         readonly string name; readonly Type type;
         protected ServiceField(XPClassInfo owner, string name, Type type) : base(owner) { this.name = name; this.type = type; IsPersistent = true; }
@@ -412,14 +412,14 @@ namespace DevExpress.Xpo.Metadata.Helpers
         public override object GetValue(object o) => (o as PersistentBase)?.GetServiceValue(name);
         public override void SetValue(object o, object v) { (o as PersistentBase)?.SetServiceValue(name, v == null ? null : ValueConvert.To(v, type)); }
     }
-    public class OptimisticLockField : ServiceField { public const string StaticName = "OptimisticLockField"; public OptimisticLockField(XPClassInfo owner) : base(owner, "OptimisticLockField", typeof(int?)) { } }
-    public class GCRecordField : ServiceField { public const string StaticName = "GCRecord"; public GCRecordField(XPClassInfo owner) : base(owner, "GCRecord", typeof(int?)) { } }
-    public class ObjectTypeField : ServiceField { public const string StaticName = "ObjectType"; public ObjectTypeField(XPClassInfo owner) : base(owner, "ObjectType", typeof(int?)) { } }
+    public partial class OptimisticLockField : ServiceField { public const string StaticName = "OptimisticLockField"; public OptimisticLockField(XPClassInfo owner) : base(owner, "OptimisticLockField", typeof(int?)) { } }
+    public partial class GCRecordField : ServiceField { public const string StaticName = "GCRecord"; public GCRecordField(XPClassInfo owner) : base(owner, "GCRecord", typeof(int?)) { } }
+    public partial class ObjectTypeField : ServiceField { public const string StaticName = "ObjectType"; public ObjectTypeField(XPClassInfo owner) : base(owner, "ObjectType", typeof(int?)) { } }
 }
 namespace DevExpress.Xpo.Metadata
 {
     /// <summary>A member added at run time (CreateMember): its value lives in the object's value store.</summary>
-    internal sealed class CustomMemberInfo : XPMemberInfo
+    internal sealed partial class CustomMemberInfo : XPMemberInfo
     {
         readonly string name; readonly Type type;
         public CustomMemberInfo(XPClassInfo owner, string name, Type type, Attribute[] attrs) : base(owner)
@@ -434,7 +434,7 @@ namespace DevExpress.Xpo.Metadata
     }
 
     /// <summary>Converts values read from a database to a member's type.</summary>
-    public static class ValueConvert
+    public static partial class ValueConvert
     {
         public static object To(object v, Type target)
         {
@@ -459,7 +459,7 @@ namespace DevExpress.Xpo.Metadata
 namespace DevExpress.Xpo
 {
     /// <summary>Stores a System.Drawing.Color as its ARGB integer.</summary>
-    public class ColorValueConverter : Metadata.ValueConverter
+    public partial class ColorValueConverter : Metadata.ValueConverter
     {
         public override Type StorageType => typeof(int);
         public override object ConvertToStorageType(object value) => value is System.Drawing.Color c ? (object)c.ToArgb() : null;

@@ -17,7 +17,7 @@ namespace DevExpress.Xpo
     public interface IXPInvalidateableObject { bool IsInvalidated { get; } void Invalidate(); }
     public interface IXPModificationsStore { void SetPropertyModified(XPMemberInfo property, object oldValue); bool HasModifications(); void ClearModifications(); }
 
-    public class ObjectChangeEventArgs : EventArgs
+    public partial class ObjectChangeEventArgs : EventArgs
     {
         public ObjectChangeEventArgs(object obj, string propertyName, object oldValue, object newValue) { Object = obj; PropertyName = propertyName; OldValue = oldValue; NewValue = newValue; Reason = ObjectChangeReason.PropertyChanged; }
         public ObjectChangeEventArgs(Session session, object obj, ObjectChangeReason reason, string propertyName, object oldValue, object newValue) : this(obj, propertyName, oldValue, newValue) { Session = session; Reason = reason; }
@@ -27,7 +27,7 @@ namespace DevExpress.Xpo
     public delegate void ObjectChangeEventHandler(object sender, ObjectChangeEventArgs e);
 
     [NonPersistent]
-    public abstract class PersistentBase : Helpers.ISessionProvider, IXPObject, INotifyPropertyChanged, IComparable, IXPCustomPropertyStore, IXPModificationsStore, IXPInvalidateableObject
+    public abstract partial class PersistentBase : Helpers.ISessionProvider, IXPObject, INotifyPropertyChanged, IComparable, IXPCustomPropertyStore, IXPModificationsStore, IXPInvalidateableObject
     {
         internal readonly Dictionary<string, object> modifiedOld = new Dictionary<string, object>();
         readonly Dictionary<string, object> store = new Dictionary<string, object>();
@@ -175,7 +175,7 @@ namespace DevExpress.Xpo
         static FieldsClass fields;
         public static FieldsClass Fields => fields ?? (fields = new FieldsClass());
         /// <summary>Typed property paths for criteria (Fields.X).</summary>
-        public class FieldsClass
+        public partial class FieldsClass
         {
             readonly string prefix;
             public FieldsClass() { prefix = ""; }
@@ -188,7 +188,7 @@ namespace DevExpress.Xpo
     }
 
     [NonPersistent]
-    public abstract class XPBaseObject : PersistentBase, IEditableObject
+    public abstract partial class XPBaseObject : PersistentBase, IEditableObject
     {
         protected XPBaseObject() { }
         protected XPBaseObject(Session session) : base(session) { }
@@ -198,20 +198,20 @@ namespace DevExpress.Xpo
         public virtual void EndEdit() { }
     }
     [NonPersistent]
-    public abstract class XPCustomObject : XPBaseObject
+    public abstract partial class XPCustomObject : XPBaseObject
     {
         protected XPCustomObject() { }
         protected XPCustomObject(Session session) : base(session) { }
         protected XPCustomObject(Session session, XPClassInfo classInfo) : base(session, classInfo) { }
     }
     [NonPersistent, DeferredDeletion(false), OptimisticLocking(false)]
-    public abstract class XPLiteObject : XPBaseObject
+    public abstract partial class XPLiteObject : XPBaseObject
     {
         protected XPLiteObject() { }
         protected XPLiteObject(Session session) : base(session) { }
     }
     [NonPersistent]
-    public abstract class XPObject : XPCustomObject
+    public abstract partial class XPObject : XPCustomObject
     {
         int oid = -1;
         protected XPObject() { }
@@ -223,7 +223,7 @@ namespace DevExpress.Xpo
 
     /// <summary>XPO's object-type record: one row per persistent class, numbered by the database.</summary>
     [Persistent("XPObjectType"), DeferredDeletion(false), OptimisticLocking(false)]
-    public class XPObjectType : XPBaseObject
+    public partial class XPObjectType : XPBaseObject
     {
         int oid; string typeName, assemblyName;
         public XPObjectType(Session session) : base(session) { }
@@ -234,7 +234,7 @@ namespace DevExpress.Xpo
     }
 
     /// <summary>The value of a [Delayed] member, loaded with the object here.</summary>
-    public class XPDelayedProperty
+    public partial class XPDelayedProperty
     {
         object value;
         public XPDelayedProperty() { }

@@ -10,7 +10,7 @@ using DevExpress.Xpo.Metadata;
 
 namespace DevExpress.Xpo
 {
-    public class XPServerCollectionSource : Component, IListSource, ISupportInitialize
+    public partial class XPServerCollectionSource : Component, IListSource, ISupportInitialize
     {
         CriteriaOperator fixedFilter;
         XpoServerModeCore list;
@@ -47,11 +47,11 @@ namespace DevExpress.Xpo
 namespace DevExpress.Xpo.Helpers
 {
     /// <summary>The list a server-mode source hands to a grid: its class's objects that fit the fixed criteria.</summary>
-    public class XpoServerModeCore : XPCollection
+    public partial class XpoServerModeCore : XPCollection
     {
         public XpoServerModeCore(Session session, XPClassInfo classInfo, CriteriaOperator fixedCriteria) : base(session, classInfo, fixedCriteria) { FixedCriteria = fixedCriteria; }
         public CriteriaOperator FixedCriteria { get; }
     }
     /// <summary>The list wrapper a server-mode grid sees while a source is being set up; it holds no criteria.</summary>
-    public class XpoServerCollectionFlagger { }
+    public partial class XpoServerCollectionFlagger { }
 }

@@ -21,25 +21,25 @@ namespace DevExpress.Xpo
     public enum PersistentCriteriaEvaluationBehavior { BeforeTransaction, InTransaction }
     public enum IdentityMapBehavior { Default, Weak, Strong }
 
-    public class ObjectManipulationEventArgs : EventArgs
+    public partial class ObjectManipulationEventArgs : EventArgs
     {
         public ObjectManipulationEventArgs(object theObject) { Object = theObject; }
         public ObjectManipulationEventArgs(Session session, object theObject) : this(theObject) { Session = session; }
         public object Object { get; } public Session Session { get; }
     }
-    public class ObjectsManipulationEventArgs : EventArgs
+    public partial class ObjectsManipulationEventArgs : EventArgs
     {
         public ObjectsManipulationEventArgs(Session session, ICollection objects) { Session = session; Objects = objects; }
         public ICollection Objects { get; } public Session Session { get; }
     }
-    public class SessionManipulationEventArgs : EventArgs { public SessionManipulationEventArgs(Session session) { Session = session; } public Session Session { get; } }
-    public class SessionOperationFailEventArgs : EventArgs { public SessionOperationFailEventArgs(Exception e) { Exception = e; } public Exception Exception { get; } public bool Handled { get; set; } }
+    public partial class SessionManipulationEventArgs : EventArgs { public SessionManipulationEventArgs(Session session) { Session = session; } public Session Session { get; } }
+    public partial class SessionOperationFailEventArgs : EventArgs { public SessionOperationFailEventArgs(Exception e) { Exception = e; } public Exception Exception { get; } public bool Handled { get; set; } }
     public delegate void ObjectManipulationEventHandler(object sender, ObjectManipulationEventArgs e);
     public delegate void ObjectsManipulationEventHandler(object sender, ObjectsManipulationEventArgs e);
     public delegate void SessionManipulationEventHandler(object sender, SessionManipulationEventArgs e);
     public delegate void SessionOperationFailEventHandler(object sender, SessionOperationFailEventArgs e);
 
-    public class SortProperty
+    public partial class SortProperty
     {
         public SortProperty() { }
         public SortProperty(string propertyName, SortingDirection direction) : this(new OperandProperty(propertyName), direction) { }
@@ -48,7 +48,7 @@ namespace DevExpress.Xpo
         public string PropertyName { get => (Property as OperandProperty)?.PropertyName ?? CriteriaOperator.ToString(Property); set => Property = CriteriaOperator.Parse(value); }
         public SortingDirection Direction { get; set; }
     }
-    public class SortingCollection : List<SortProperty>
+    public partial class SortingCollection : List<SortProperty>
     {
         public SortingCollection() { }
         public SortingCollection(params SortProperty[] sortProperties) { if (sortProperties != null) AddRange(sortProperties.Where(s => s != null)); }
@@ -56,7 +56,7 @@ namespace DevExpress.Xpo
         public new SortProperty this[int index] { get => base[index]; set => base[index] = value; }
     }
 
-    public class ObjectsQuery
+    public partial class ObjectsQuery
     {
         public ObjectsQuery(XPClassInfo classInfo, CriteriaOperator criteria, SortingCollection sorting, int skipSelectedRecords, int topSelectedRecords, CollectionCriteriaPatcher collectionCriteriaPatcher, bool force)
         { ClassInfo = classInfo; Criteria = criteria; Sorting = sorting; SkipSelectedRecords = skipSelectedRecords; TopSelectedRecords = topSelectedRecords; CollectionCriteriaPatcher = collectionCriteriaPatcher ?? new CollectionCriteriaPatcher(false); Force = force; }
@@ -64,7 +64,7 @@ namespace DevExpress.Xpo
             : this(classInfo, criteria, sorting, 0, topSelectedRecords, collectionCriteriaPatcher, force) { }
         public XPClassInfo ClassInfo; public CriteriaOperator Criteria; public SortingCollection Sorting; public int SkipSelectedRecords, TopSelectedRecords; public CollectionCriteriaPatcher CollectionCriteriaPatcher; public bool Force;
     }
-    public class CollectionCriteriaPatcher
+    public partial class CollectionCriteriaPatcher
     {
         public CollectionCriteriaPatcher(bool selectDeleted) { SelectDeleted = selectDeleted; }
         public CollectionCriteriaPatcher(bool selectDeleted, object typesManager) : this(selectDeleted) { }
@@ -94,7 +94,7 @@ namespace DevExpress.Xpo
     public delegate void AsyncSelectDataCallback(List<object[]> result, Exception ex);
 
     /// <summary>A data layer: hands statements to its data store and keeps the schema of the classes it has met up to date.</summary>
-    public abstract class BaseDataLayer : IDataLayer, ICommandChannel
+    public abstract partial class BaseDataLayer : IDataLayer, ICommandChannel
     {
         readonly HashSet<string> updated = new HashSet<string>();
         protected BaseDataLayer(XPDictionary dictionary, IDataStore provider) { Dictionary = dictionary ?? XpoDefault.GetDictionary(); ConnectionProvider = provider; }
@@ -133,13 +133,13 @@ namespace DevExpress.Xpo
         }
         public virtual void Dispose() { (ConnectionProvider as IDisposable)?.Dispose(); }
     }
-    public class SimpleDataLayer : BaseDataLayer
+    public partial class SimpleDataLayer : BaseDataLayer
     {
         public static bool SuppressReentrancyAndThreadSafetyCheck { get; set; }
         public SimpleDataLayer(IDataStore provider) : base(null, provider) { }
         public SimpleDataLayer(XPDictionary dictionary, IDataStore provider) : base(dictionary, provider) { }
     }
-    public class ThreadSafeDataLayer : BaseDataLayer
+    public partial class ThreadSafeDataLayer : BaseDataLayer
     {
         readonly object sync = new object();
         public ThreadSafeDataLayer(XPDictionary dictionary, IDataStore provider) : base(dictionary, provider) { }
@@ -150,7 +150,7 @@ namespace DevExpress.Xpo
     }
 
     /// <summary>The object layer: turns object queries into statements for the data layer and rows into objects.</summary>
-    public class SimpleObjectLayer : IObjectLayer
+    public partial class SimpleObjectLayer : IObjectLayer
     {
         public SimpleObjectLayer(IDataLayer dataLayer) { DataLayer = dataLayer; }
         public IDataLayer DataLayer { get; }
@@ -165,7 +165,7 @@ namespace DevExpress.Xpo
     }
 
     [ToolboxItem(false)]
-    public class Session : Component
+    public partial class Session : Component
     {
         readonly Dictionary<string, object> identityMap = new Dictionary<string, object>();
         readonly List<object> toSave = new List<object>();
@@ -843,14 +843,14 @@ namespace DevExpress.Xpo
     }
 
     /// <summary>Checks that the XPObjectType records the typed objects need exist.</summary>
-    public class ObjectTypesManager
+    public partial class ObjectTypesManager
     {
         readonly Session session;
         public ObjectTypesManager(Session session) { this.session = session; }
         public void EnsureIsTypedObjectValid() { }
     }
 
-    public class UnitOfWork : Session
+    public partial class UnitOfWork : Session
     {
         public UnitOfWork() : base() { }
         public UnitOfWork(IContainer container) : base(container) { }
@@ -867,7 +867,7 @@ namespace DevExpress.Xpo
         public override void BeginTransaction() { }
     }
 
-    public class NestedUnitOfWork : UnitOfWork
+    public partial class NestedUnitOfWork : UnitOfWork
     {
         public NestedUnitOfWork(Session parent) : base(parent.DataLayer) { Parent = parent; }
         public Session Parent { get; }
@@ -878,13 +878,13 @@ namespace DevExpress.Xpo
 }
 namespace DevExpress.Xpo.Helpers
 {
-    public class PurgeResult
+    public partial class PurgeResult
     {
         public PurgeResult(int processed, int purged, int nonPurged, int referencedByNonDeletedObjects) { Processed = processed; Purged = purged; NonPurged = nonPurged; ReferencedByNonDeletedObjects = referencedByNonDeletedObjects; }
         public int Processed { get; } public int Purged { get; } public int NonPurged { get; } public int ReferencedByNonDeletedObjects { get; }
     }
     /// <summary>A dictionary keyed by object identity (reference equality).</summary>
-    public class ObjectDictionary<T> : Dictionary<object, T>
+    public partial class ObjectDictionary<T> : Dictionary<object, T>
     {
         sealed class RefEq : IEqualityComparer<object>
         {

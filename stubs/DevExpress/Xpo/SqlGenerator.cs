@@ -42,7 +42,7 @@ namespace DevExpress.Xpo.DB
 namespace DevExpress.Xpo.DB.Helpers
 {
     /// <summary>SQL text with its parameter values and names.</summary>
-    public class Query
+    public partial class Query
     {
         public string Sql; public QueryParameterCollection Parameters; public IList ParametersNames; public int SkipSelectedRecords; public int TopSelectedRecords;
         public Query(string sql) : this(sql, new QueryParameterCollection(), new List<string>()) { }
@@ -51,7 +51,7 @@ namespace DevExpress.Xpo.DB.Helpers
         public override string ToString() => Sql;
     }
 
-    public abstract class BaseSqlGenerator
+    public abstract partial class BaseSqlGenerator
     {
         protected readonly ISqlGeneratorFormatter formatter;
         protected QueryParameterCollection queryParams = new QueryParameterCollection();
@@ -204,7 +204,7 @@ namespace DevExpress.Xpo.DB.Helpers
         }
     }
 
-    public class SelectSqlGenerator : BaseSqlGenerator
+    public partial class SelectSqlGenerator : BaseSqlGenerator
     {
         public SelectSqlGenerator(ISqlGeneratorFormatter formatter) : base(formatter) { }
         public SelectSqlGenerator(ISqlGeneratorFormatter formatter, BaseSqlGenerator parentGenerator, IList<string> propertyAliases) : base(formatter, parentGenerator) { }
@@ -229,7 +229,7 @@ namespace DevExpress.Xpo.DB.Helpers
         }
     }
 
-    public class InsertSqlGenerator : BaseSqlGenerator
+    public partial class InsertSqlGenerator : BaseSqlGenerator
     {
         public InsertSqlGenerator(ISqlGeneratorFormatter formatter) : base(formatter) { }
         public Query GenerateSql(InsertStatement ins)
@@ -241,7 +241,7 @@ namespace DevExpress.Xpo.DB.Helpers
             return GetQuery(formatter.FormatInsert(table, string.Join(",", cols), string.Join(",", vals)));
         }
     }
-    public class UpdateSqlGenerator : BaseSqlGenerator
+    public partial class UpdateSqlGenerator : BaseSqlGenerator
     {
         public UpdateSqlGenerator(ISqlGeneratorFormatter formatter) : base(formatter) { }
         protected override string FormatOperand(QueryOperand q) => formatter.FormatColumn(formatter.ComposeSafeColumnName(q.ColumnName));
@@ -258,7 +258,7 @@ namespace DevExpress.Xpo.DB.Helpers
             return GetQuery(formatter.FormatUpdate(table, string.Join(",", sets), Process(upd.Condition)));
         }
     }
-    public class DeleteSqlGenerator : BaseSqlGenerator
+    public partial class DeleteSqlGenerator : BaseSqlGenerator
     {
         public DeleteSqlGenerator(ISqlGeneratorFormatter formatter) : base(formatter) { }
         protected override string FormatOperand(QueryOperand q) => formatter.FormatColumn(formatter.ComposeSafeColumnName(q.ColumnName));

@@ -10,7 +10,7 @@ using System.Reflection;
 
 namespace DevExpress.XtraEditors.Controls
 {
-    public class ComboBoxItemCollection : CollectionBase
+    public partial class ComboBoxItemCollection : CollectionBase
     {
         public ComboBoxItemCollection() { }
         public ComboBoxItemCollection(object properties) { Owner = properties; }
@@ -25,7 +25,7 @@ namespace DevExpress.XtraEditors.Controls
         public void BeginUpdate() { }
         public void EndUpdate() { }
     }
-    public class ImageComboBoxItem
+    public partial class ImageComboBoxItem
     {
         public ImageComboBoxItem() { }
         public ImageComboBoxItem(object value) : this(Convert.ToString(value), value, -1) { }
@@ -37,7 +37,7 @@ namespace DevExpress.XtraEditors.Controls
         public int ImageIndex { get; set; } = -1;
         public override string ToString() => Description ?? Convert.ToString(Value);
     }
-    public class ImageComboBoxItemCollection : ComboBoxItemCollection
+    public partial class ImageComboBoxItemCollection : ComboBoxItemCollection
     {
         public ImageComboBoxItemCollection(object properties) : base(properties) { }
         public new ImageComboBoxItem this[int index] => (ImageComboBoxItem)List[index];

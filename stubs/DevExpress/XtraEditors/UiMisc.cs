@@ -13,7 +13,7 @@ namespace DevExpress.LookAndFeel
 {
     public enum LookAndFeelStyle { Flat, UltraFlat, Style3D, Office2003, Skin }
     /// <summary>A control's look and feel; one that uses the default follows UserLookAndFeel.Default.</summary>
-    public class UserLookAndFeel
+    public partial class UserLookAndFeel
     {
         public static UserLookAndFeel Default { get; } = new UserLookAndFeel(null) { UseDefaultLookAndFeel = false };
         public UserLookAndFeel() : this(null) { }
@@ -54,14 +54,14 @@ namespace DevExpress.LookAndFeel
         public bool GetTouchUI() => false;
         public bool CompactUIModeForced { get; set; }
     }
-    public class DefaultLookAndFeel : System.ComponentModel.Component
+    public partial class DefaultLookAndFeel : System.ComponentModel.Component
     {
         public DefaultLookAndFeel() { }
         public DefaultLookAndFeel(System.ComponentModel.IContainer c) { c?.Add(this); }
         public UserLookAndFeel LookAndFeel => UserLookAndFeel.Default;
         public void EnableBonusSkins() { }
     }
-    public static class LookAndFeelHelper
+    public static partial class LookAndFeelHelper
     {
         public static System.Drawing.Color GetSystemColor(UserLookAndFeel lookAndFeel, System.Drawing.Color color) => color;
         public static System.Drawing.Color GetSystemColorEx(UserLookAndFeel lookAndFeel, System.Drawing.Color color) => color;
@@ -71,7 +71,7 @@ namespace DevExpress.LookAndFeel
 namespace DevExpress.Skins
 {
     /// <summary>A skin's named colours and elements; the stand-in's skins use the system colours.</summary>
-    public class Skin
+    public partial class Skin
     {
         public static string DefaultSkinPaletteName = "DefaultSkinPalette";
         public string Name { get; set; }
@@ -83,17 +83,17 @@ namespace DevExpress.Skins
         public SvgPalettes CustomSvgPalettes { get; } = new SvgPalettes();
         public SvgPalettes SvgPalettes { get; } = new SvgPalettes();
     }
-    public class SkinSvgPalette : Utils.Svg.SvgPalette { public Utils.Svg.SvgPalette CustomPalette { get; set; } }
+    public partial class SkinSvgPalette : Utils.Svg.SvgPalette { public Utils.Svg.SvgPalette CustomPalette { get; set; } }
     /// <summary>A skin's palettes by name, made on first use.</summary>
-    public class SvgPalettes
+    public partial class SvgPalettes
     {
         readonly System.Collections.Generic.Dictionary<string, SkinSvgPalette> map = new System.Collections.Generic.Dictionary<string, SkinSvgPalette>();
         public SkinSvgPalette this[string name] { get { name = name ?? ""; if (!map.TryGetValue(name, out var p)) map[name] = p = new SkinSvgPalette { Name = name }; return p; } }
         public System.Collections.Generic.IEnumerable<string> Keys => map.Keys;
         public int Count => map.Count;
     }
-    public class SkinProperties : System.Collections.Generic.Dictionary<string, object> { public object GetProperty(string n) => TryGetValue(n, out var v) ? v : null; public bool GetBoolean(string n) => GetProperty(n) is bool b && b; public int GetInteger(string n) => GetProperty(n) is int i ? i : 0; }
-    public class SkinColors
+    public partial class SkinProperties : System.Collections.Generic.Dictionary<string, object> { public object GetProperty(string n) => TryGetValue(n, out var v) ? v : null; public bool GetBoolean(string n) => GetProperty(n) is bool b && b; public int GetInteger(string n) => GetProperty(n) is int i ? i : 0; }
+    public partial class SkinColors
     {
         readonly System.Collections.Generic.Dictionary<string, Color> set = new System.Collections.Generic.Dictionary<string, Color>();
         public Color this[string name]
@@ -122,7 +122,7 @@ namespace DevExpress.Skins
         public Color GetColor(string name) => this[name];
         public Color GetColor(string name, Color defaultColor) { var c = this[name]; return c.IsEmpty ? defaultColor : c; }
     }
-    public class SkinColor
+    public partial class SkinColor
     {
         public Color BackColor { get; set; }
         public Color BackColor2 { get; set; }
@@ -135,7 +135,7 @@ namespace DevExpress.Skins
     }
     public enum SkinImageState { Normal, Hot, Pressed, Disabled, Selected }
     public enum SkinProductId { Common, Editors, Grid, Bars, Ribbon, Docking, Tab, Navigation, Layout, Form }
-    public class SkinElement
+    public partial class SkinElement
     {
         public string ElementName { get; set; }
         public SkinColor Color { get; } = new SkinColor();
@@ -144,15 +144,15 @@ namespace DevExpress.Skins
         public object Glyph { get; set; }
         public System.Drawing.Size Size { get; set; }
     }
-    public class SkinContainer { public SkinContainer(string name) { SkinName = name; } public string SkinName { get; } public string SkinNameCore => SkinName; public bool IsBonus { get; set; } public string ToolTip { get; set; } }
-    public class SkinContainerCollection : System.Collections.Generic.List<SkinContainer>
+    public partial class SkinContainer { public SkinContainer(string name) { SkinName = name; } public string SkinName { get; } public string SkinNameCore => SkinName; public bool IsBonus { get; set; } public string ToolTip { get; set; } }
+    public partial class SkinContainerCollection : System.Collections.Generic.List<SkinContainer>
     {
         public SkinContainer this[string name] => Find(s => string.Equals(s.SkinName, name, System.StringComparison.OrdinalIgnoreCase));
         public bool Contains(string name) => this[name] != null;
     }
     /// <summary>The registered skins: the built-in names plus those of assemblies registered with RegisterAssembly
     /// (each public class's string[] SkinInfo* properties name one skin).</summary>
-    public class SkinManager
+    public partial class SkinManager
     {
         public static SkinManager Default { get; } = new SkinManager();
         public SkinManager() { foreach (var n in new[] { "DevExpress Style", "DevExpress Dark Style", "Office 2019 Colorful", "Basic", "The Bezier", "Office 2016 Colorful", "Office 2013", "VS2010", "Seven Classic", "Visual Studio 2013 Blue" }) Skins.Add(new SkinContainer(n)); }
@@ -183,7 +183,7 @@ namespace DevExpress.Skins
         public void RegisterSkin(object creator) { }
         public static void RegisterSkins(System.Reflection.Assembly asm) => Default.RegisterAssembly(asm);
     }
-    public static class CommonSkins
+    public static partial class CommonSkins
     {
         static readonly System.Collections.Generic.Dictionary<string, Skin> skins = new System.Collections.Generic.Dictionary<string, Skin>();
         internal static Skin GetSkinByName(string name) { name = name ?? ""; if (!skins.TryGetValue(name, out var s)) skins[name] = s = new Skin { Name = name }; return s; }
@@ -191,27 +191,27 @@ namespace DevExpress.Skins
         public static Skin GetSkin(object provider) => GetSkin(provider as LookAndFeel.UserLookAndFeel);
         public const string SkinForm = "Form", SkinLabel = "Label", SkinGroupPanel = "GroupPanel", SkinTextBorder = "TextBorder", SkinButton = "Button", SkinToolTipWindow = "ToolTipWindow";
     }
-    public static class GridSkins
+    public static partial class GridSkins
     {
         public static Skin GetSkin(LookAndFeel.UserLookAndFeel lookAndFeel) => CommonSkins.GetSkin(lookAndFeel);
         public static Skin GetSkin(object provider) => CommonSkins.GetSkin(provider as LookAndFeel.UserLookAndFeel);
         public const string SkinGridEvenRow = "GridEvenRow", SkinGridOddRow = "GridOddRow", SkinGridGroupPanel = "GridGroupPanel", SkinGridRow = "GridRow", SkinHeader = "Header", SkinGridLine = "GridLine";
     }
-    public static class TabSkins
+    public static partial class TabSkins
     {
         public static Skin GetSkin(LookAndFeel.UserLookAndFeel lookAndFeel) => CommonSkins.GetSkin(lookAndFeel);
         public const string SkinTabPane = "TabPane", SkinTabHeader = "TabHeader";
     }
-    public static class EditorsSkins { public static Skin GetSkin(LookAndFeel.UserLookAndFeel l) => CommonSkins.GetSkin(l); public const string SkinTextBox = "TextBox"; }
-    public static class BarSkins { public static Skin GetSkin(LookAndFeel.UserLookAndFeel l) => CommonSkins.GetSkin(l); }
-    public static class RibbonSkins { public static Skin GetSkin(LookAndFeel.UserLookAndFeel l) => CommonSkins.GetSkin(l); }
-    public static class DockingSkins { public static Skin GetSkin(LookAndFeel.UserLookAndFeel l) => CommonSkins.GetSkin(l); }
-    public static class NavBarSkins { public static Skin GetSkin(LookAndFeel.UserLookAndFeel l) => CommonSkins.GetSkin(l); }
+    public static partial class EditorsSkins { public static Skin GetSkin(LookAndFeel.UserLookAndFeel l) => CommonSkins.GetSkin(l); public const string SkinTextBox = "TextBox"; }
+    public static partial class BarSkins { public static Skin GetSkin(LookAndFeel.UserLookAndFeel l) => CommonSkins.GetSkin(l); }
+    public static partial class RibbonSkins { public static Skin GetSkin(LookAndFeel.UserLookAndFeel l) => CommonSkins.GetSkin(l); }
+    public static partial class DockingSkins { public static Skin GetSkin(LookAndFeel.UserLookAndFeel l) => CommonSkins.GetSkin(l); }
+    public static partial class NavBarSkins { public static Skin GetSkin(LookAndFeel.UserLookAndFeel l) => CommonSkins.GetSkin(l); }
 }
 namespace DevExpress.UserSkins
 {
     /// <summary>The bonus skins: registering adds their names to the skin manager.</summary>
-    public static class BonusSkins
+    public static partial class BonusSkins
     {
         public static void Register() { foreach (var n in new[] { "Coffee", "Liquid Sky", "London Liquid Sky", "Glass Oceans", "Stardust", "Xmas 2008 Blue", "Valentine", "McSkin", "Summer 2008", "Pumpkin", "Dark Side", "Springtime", "Darkroom", "Foggy", "High Contrast", "Seven", "Sharp", "Sharp Plus", "Caramel", "Money Twins", "Lilian", "iMaginary", "Black", "Blue" }) if (!Skins.SkinManager.Default.Skins.Contains(n)) Skins.SkinManager.Default.Skins.Add(new Skins.SkinContainer(n) { IsBonus = true }); }
     }
@@ -219,13 +219,13 @@ namespace DevExpress.UserSkins
 namespace DevExpress.XtraEditors
 {
     public enum FilterCriteriaDisplayStyle { Default, Text, Visual }
-    public static class WindowsFormsSettings
+    public static partial class WindowsFormsSettings
     {
         public static FilterCriteriaDisplayStyle FilterCriteriaDisplayStyle { get; set; }
         public static Utils.DefaultBoolean CompactUIMode { get; set; } = Utils.DefaultBoolean.Default;
     }
     /// <summary>A bar-code control; QR symbology is drawn by QRCoder.</summary>
-    public class BarCodeControl : System.Windows.Forms.Control
+    public partial class BarCodeControl : System.Windows.Forms.Control
     {
         public bool AutoModule { get; set; }
         public bool ShowText { get; set; } = true;
@@ -256,18 +256,18 @@ namespace DevExpress.XtraEditors
 namespace DevExpress.XtraPrinting.BarCode
 {
     public enum QRCodeVersion { AutoVersion = 0 }
-    public abstract class BarCodeGeneratorBase { }
-    public class QRCodeGenerator : BarCodeGeneratorBase { public QRCodeVersion Version { get; set; } }
+    public abstract partial class BarCodeGeneratorBase { }
+    public partial class QRCodeGenerator : BarCodeGeneratorBase { public QRCodeVersion Version { get; set; } }
 }
 namespace DevExpress.XtraRichEdit
 {
-    public static class RichEditControlCompatibility { public static bool UseThemeFonts { get; set; } = true; }
+    public static partial class RichEditControlCompatibility { public static bool UseThemeFonts { get; set; } = true; }
 }
 namespace DevExpress.Compression
 {
-    public class ZipItem { public string Name { get; set; } internal string Source; }
+    public partial class ZipItem { public string Name { get; set; } internal string Source; }
     /// <summary>A zip archive built from folders and files, written and read through System.IO.Compression.</summary>
-    public class ZipArchive : IDisposable
+    public partial class ZipArchive : IDisposable
     {
         readonly List<ZipItem> items = new List<ZipItem>();
         public int Count => items.Count;

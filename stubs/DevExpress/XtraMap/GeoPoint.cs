@@ -1,7 +1,7 @@
 // Stand-in for DevExpress.XtraMap (the DevExpress map control, not served by any registry).
 namespace DevExpress.XtraMap
 {
-    public class GeoPoint
+    public partial class GeoPoint
     {
         public GeoPoint() { }
         public GeoPoint(double latitude, double longitude) { Latitude = latitude; Longitude = longitude; }

@@ -1,21 +1,21 @@
 // Stand-in for DevExpress.XtraMap geocoding and routing results (locations, addresses, route legs), not served by any registry.
 namespace DevExpress.XtraMap
 {
-    public class AddressBase { }
+    public partial class AddressBase { }
 
-    public class BingAddress : AddressBase
+    public partial class BingAddress : AddressBase
     {
         public string AddressLine { get; set; }
         public string Locality { get; set; }
     }
 
-    public class AzureAddress : AddressBase
+    public partial class AzureAddress : AddressBase
     {
         public string AddressLine { get; set; }
         public string Locality { get; set; }
     }
 
-    public class LocationInformation
+    public partial class LocationInformation
     {
         public LocationInformation() { }
         public LocationInformation(GeoPoint location, string entityType, string displayName, AddressBase address)
@@ -28,7 +28,7 @@ namespace DevExpress.XtraMap
         public AddressBase Address { get; set; }
     }
 
-    public class BingRouteLeg { }
+    public partial class BingRouteLeg { }
 
-    public class AzureRouteLeg { }
+    public partial class AzureRouteLeg { }
 }

@@ -7,18 +7,18 @@ namespace DevExpress.XtraMap
 {
     public enum TextAlignment { TopLeft, TopCenter, TopRight, MiddleLeft, MiddleCenter, MiddleRight, BottomLeft, BottomCenter, BottomRight }
 
-    public class MapItemAttribute
+    public partial class MapItemAttribute
     {
         public string Name { get; set; }
         public object Value { get; set; }
     }
 
-    public class MapItemAttributeCollection : List<MapItemAttribute>
+    public partial class MapItemAttributeCollection : List<MapItemAttribute>
     {
         public MapItemAttribute this[string name] => Find(a => a.Name == name);
     }
 
-    public abstract class MapItem
+    public abstract partial class MapItem
     {
         public MapItemAttributeCollection Attributes { get; } = new MapItemAttributeCollection();
         public string ToolTipPattern { get; set; }
@@ -26,7 +26,7 @@ namespace DevExpress.XtraMap
         public DevExpress.Utils.DefaultBoolean EnableHighlighting { get; set; }
     }
 
-    public abstract class MapPointer : MapItem
+    public abstract partial class MapPointer : MapItem
     {
         public GeoPoint Location { get; set; }
         public string Text { get; set; }
@@ -34,9 +34,9 @@ namespace DevExpress.XtraMap
         public Image Image { get; set; }
     }
 
-    public class MapPushpin : MapPointer { }
+    public partial class MapPushpin : MapPointer { }
 
-    public class MapCustomElement : MapPointer
+    public partial class MapCustomElement : MapPointer
     {
         public TextAlignment TextAlignment { get; set; }
     }

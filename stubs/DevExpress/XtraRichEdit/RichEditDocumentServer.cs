@@ -4,11 +4,11 @@ using System;
 
 namespace DevExpress.XtraRichEdit
 {
-    public class HtmlDocumentExporterOptions { public bool EmbedImages { get; set; } }
-    public class RichEditDocumentExportOptions { public HtmlDocumentExporterOptions Html { get; } = new HtmlDocumentExporterOptions(); }
-    public class RichEditControlOptions { public RichEditDocumentExportOptions Export { get; } = new RichEditDocumentExportOptions(); }
+    public partial class HtmlDocumentExporterOptions { public bool EmbedImages { get; set; } }
+    public partial class RichEditDocumentExportOptions { public HtmlDocumentExporterOptions Html { get; } = new HtmlDocumentExporterOptions(); }
+    public partial class RichEditControlOptions { public RichEditDocumentExportOptions Export { get; } = new RichEditDocumentExportOptions(); }
 
-    public class RichEditDocumentServer : IDisposable
+    public partial class RichEditDocumentServer : IDisposable
     {
         public RichEditControlOptions Options { get; } = new RichEditControlOptions();
         public string RtfText { get; set; }
