@@ -257,6 +257,11 @@ namespace DevExpress.XtraSplashScreen
         public void ShowWaitForm()
         {
             if (IsSplashFormVisible) return;
+            // A form of the program's own (a SplashScreen or SplashFormBase subclass) is shown as it is and gets the commands.
+            if (SplashFormType != null && typeof(Form).IsAssignableFrom(SplashFormType) && SplashFormType != typeof(XtraWaitForm.WaitForm) && !SplashFormType.IsAbstract)
+            {
+                try { shown = (Form)Activator.CreateInstance(SplashFormType); shown.Show(); shown.Refresh(); return; } catch { shown = null; }
+            }
             shown = new Form { FormBorderStyle = FormBorderStyle.FixedSingle, ControlBox = false, ShowInTaskbar = false, StartPosition = FormStartPosition.CenterScreen, ClientSize = new Size(260, 70), TopMost = true, Text = "" };
             caption = new Label { Left = 12, Top = 10, Width = 236, Height = 20, Font = new Font(SystemFonts.DefaultFont, FontStyle.Bold), Text = "Please wait" };
             description = new Label { Left = 12, Top = 36, Width = 236, Height = 20, Text = "Loading ..." };
@@ -266,8 +271,13 @@ namespace DevExpress.XtraSplashScreen
         public void CloseWaitForm() { if (shown != null && !shown.IsDisposed) { try { shown.Close(); shown.Dispose(); } catch { } } shown = null; }
         public void SetWaitFormCaption(string c) { if (caption != null) { caption.Text = c; caption.Refresh(); } }
         public void SetWaitFormDescription(string d) { if (description != null) { description.Text = d; description.Refresh(); } }
-        public void SendCommand(Enum cmd, object arg) { if (description != null && arg is string s) { description.Text = s; description.Refresh(); } }
-        public void SendCommand(object cmd, object arg) { if (description != null && arg is string s) { description.Text = s; description.Refresh(); } }
+        public void SendCommand(Enum cmd, object arg)
+        {
+            if (shown is SplashScreen ss) { ss.ProcessCommand(cmd, arg); return; }
+            if (shown is SplashFormBase sf) { sf.ProcessCommand(cmd, arg); return; }
+            if (description != null && arg is string s) { description.Text = s; description.Refresh(); }
+        }
+        public void SendCommand(object cmd, object arg) { if (cmd is Enum e) SendCommand(e, arg); else if (description != null && arg is string s) { description.Text = s; description.Refresh(); } }
         public void Invalidate() { }
         public static bool IsSplashFormVisible2 => Default?.IsSplashFormVisible ?? false;
     }
