@@ -212,7 +212,21 @@ namespace DevExpress.XtraGrid
         public void ForceInitialize() { mainView?.OnDataSourceSet(); }
         public void BeginInit() { }
         public void EndInit() { if (mainView == null) MainView = CreateDefaultView(); }
-        public virtual BaseView CreateView(string name) => new GridView(this);
+        /// <summary>A view by its registered name: the registrators the control adds (RegisterAvailableViewsCore) make it and its key handler.</summary>
+        public virtual BaseView CreateView(string name)
+        {
+            var reg = new Registrator.InfoCollection();
+            RegisterAvailableViewsCore(reg);
+            foreach (var r in reg)
+            {
+                if (r.ViewName != name) continue;
+                var v = r.CreateView(this);
+                if (v == null) break;
+                if (r is Registrator.GridInfoRegistrator g) { var h = g.CreateHandler(v); if (h != null) v.KeyDown += (s, e) => h.RaiseKeyDown(e); }
+                return v;
+            }
+            return new GridView(this);
+        }
         protected virtual BaseView CreateDefaultView() => CreateView("GridView");
         protected virtual void RegisterAvailableViewsCore(Registrator.InfoCollection collection) { }
         public Views.Grid.GridView GetMainGridView() => mainView as Views.Grid.GridView;

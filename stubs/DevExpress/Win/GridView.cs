@@ -462,7 +462,15 @@ namespace DevExpress.XtraGrid.Views.Grid
         protected virtual void RaiseCustomRowCellEdit(CustomRowCellEditEventArgs e) => CustomRowCellEdit?.Invoke(this, e);
         public XtraEditors.Repository.RepositoryItem GetRowCellRepositoryItem(int rowHandle, GridColumn c) { var e = new CustomRowCellEditEventArgs(rowHandle, c, c?.ColumnEdit); CustomRowCellEdit?.Invoke(this, e); return e.RepositoryItem; }
         protected override GridColumn CreateColumn() => new GridColumn();
-        public Customization.CustomizationForm CustomizationForm => null;
+        Customization.CustomizationForm customizationForm;
+        public Customization.CustomizationForm CustomizationForm => customizationForm != null && !customizationForm.IsDisposed ? customizationForm : null;
+        /// <summary>Shows the column chooser made by CreateCustomizationForm.</summary>
+        public override void ShowCustomization()
+        {
+            if (CustomizationForm == null) { customizationForm = CreateCustomizationForm(); customizationForm.FormClosed += (s, e) => HideCustomizationForm?.Invoke(this, EventArgs.Empty); }
+            customizationForm.Show(); ShowCustomizationForm?.Invoke(this, EventArgs.Empty);
+        }
+        public override void HideCustomization() { CustomizationForm?.Close(); customizationForm = null; }
         public void ShowCustomization2() { }
         public override void Assign(BaseView v, bool copyEvents) { if (v is GridView g) { foreach (var c in g.Columns) { var n = CreateColumnInternal(); n.Assign(c); Columns.Add(n); } } }
         public GridView CreateCopy2() => new GridView();
@@ -489,8 +497,31 @@ namespace DevExpress.XtraGrid.Views.Grid
     public partial class GridColumnInfoArgs : Utils.Drawing.HeaderObjectInfoArgs { public GridColumn Column { get; set; } }
     public partial class GridRowInfoCollection : List<GridRowInfo> { }
 }
-namespace DevExpress.XtraGrid.Views.Grid.Customization { public partial class CustomizationForm : Form { public CustomizationForm(Grid.GridView v) { View = v; } public Grid.GridView View { get; } protected virtual void CreateListBox() { } protected virtual XtraEditors.Customization.CustomizationListBoxBase CreateCustomizationListBox() => new XtraEditors.Customization.CustomizationListBoxBase(); } }
-namespace DevExpress.XtraGrid.Views.Grid.Handler { public partial class GridHandler : Base.Handler.BaseViewHandler { public GridHandler(Grid.GridView v) : base(v) { } protected virtual bool OnKeyDown(KeyEventArgs e) => false; } }
+namespace DevExpress.XtraGrid.Views.Grid.Customization
+{
+    /// <summary>The column chooser: a window with the list of the view's hidden columns (ColumnsPage holds it).</summary>
+    public partial class CustomizationForm : Form
+    {
+        public CustomizationForm(Grid.GridView v)
+        {
+            View = v; Text = "Customization"; FormBorderStyle = FormBorderStyle.SizableToolWindow; ShowInTaskbar = false; ClientSize = new Size(220, 300);
+            ColumnsPage = new Panel { Dock = DockStyle.Fill }; Controls.Add(ColumnsPage);
+            CreateListBox();
+        }
+        public Grid.GridView View { get; }
+        public Control ColumnsPage { get; }
+        public XtraEditors.Customization.CustomizationListBoxBase ActiveListBox { get; private set; }
+        public XtraEditors.Customization.CustomizationListBoxBase Columns => ActiveListBox;
+        protected void SetActiveListBox(XtraEditors.Customization.CustomizationListBoxBase lb) => ActiveListBox = lb;
+        protected virtual void CreateListBox()
+        {
+            var lb = CreateCustomizationListBox() ?? new XtraEditors.Customization.CustomizationListBoxBase(this);
+            lb.Dock = DockStyle.Fill; ActiveListBox = lb; ColumnsPage.Controls.Add(lb); lb.Populate();
+        }
+        protected virtual XtraEditors.Customization.CustomizationListBoxBase CreateCustomizationListBox() => new XtraEditors.Customization.CustomizationListBoxBase(this);
+    }
+}
+namespace DevExpress.XtraGrid.Views.Grid.Handler { public partial class GridHandler : Base.Handler.BaseViewHandler { public GridHandler(Grid.GridView v) : base(v) { } protected override void OnKeyDown(KeyEventArgs e) { } } }
 namespace DevExpress.XtraGrid.Views.Grid.Drawing { public partial class GridViewDrawArgs { public Grid.ViewInfo.GridViewInfo ViewInfo { get; set; } public GraphicsCache Cache { get; set; } } }
 namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
 {

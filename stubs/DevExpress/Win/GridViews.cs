@@ -704,10 +704,10 @@ namespace DevExpress.XtraGrid.Views.Base
         public void StartIncrementalSearch(string text) { }
         public void StopIncrementalSearch() { }
         public string GetFilterDisplayText(ViewFilter f) => activeFilterString;
-        public void ShowCustomization() { }
-        public void HideCustomization() { }
-        public void ColumnsCustomization() { }
-        public void ColumnsCustomization(Point p) { }
+        public virtual void ShowCustomization() { }
+        public virtual void HideCustomization() { }
+        public void ColumnsCustomization() => ShowCustomization();
+        public void ColumnsCustomization(Point p) => ShowCustomization();
         public Rectangle CustomizationFormBounds { get; set; }
         public virtual void CheckRecreateDataController() { }
         public bool CanSortColumn(GridColumn c) => true;
@@ -773,6 +773,6 @@ namespace DevExpress.XtraGrid.Views.Base
     public partial class CustomDrawObjectEventArgs : EventArgs { public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public bool Handled { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public Utils.Drawing.ObjectInfoArgs Info { get; set; } public void DefaultDraw() { } }
     public partial class RowObjectCustomDrawEventArgs : CustomDrawObjectEventArgs { public int RowHandle { get; set; } }
 }
-namespace DevExpress.XtraGrid.Views.Base.Handler { public partial class BaseViewHandler { public BaseViewHandler(Base.BaseView v) { } } }
+namespace DevExpress.XtraGrid.Views.Base.Handler { public partial class BaseViewHandler { public BaseViewHandler(Base.BaseView v) { View = v; } public Base.BaseView View { get; } protected virtual void OnKeyDown(System.Windows.Forms.KeyEventArgs e) { } internal void RaiseKeyDown(System.Windows.Forms.KeyEventArgs e) => OnKeyDown(e); } }
 namespace DevExpress.XtraGrid.Views.Base.ViewInfo { public partial class BaseViewInfo : Base.BaseViewInfo { } }
 namespace DevExpress.Data.Filtering { public enum FilterEditorViewMode2 { Visual, Text, VisualAndText, TextAndVisual } }

@@ -47,47 +47,124 @@ namespace DevExpress.XtraEditors
         protected override Repository.RepositoryItem CreateRepositoryItem() => new Repository.RepositoryItemTokenEdit();
         protected override Control CreateInnerControl() => new TextBox();
     }
+    /// <summary>The criteria of a filter, edited as text in the criteria language (a TextBox); the columns of the source are offered through the view info's column menu.</summary>
     public partial class FilterControl : Control
     {
+        internal readonly TextBox Text2 = new TextBox { Dock = DockStyle.Fill, Multiline = true, ScrollBars = ScrollBars.Vertical };
+        Data.Filtering.CriteriaOperator criteria;
+        public FilterControl()
+        {
+            Controls.Add(Text2);
+            Text2.Validated += (s, e) => { try { FilterString = Text2.Text; } catch (Exception) { } };
+        }
         public object SourceControl { get; set; }
-        public Data.Filtering.CriteriaOperator FilterCriteria { get; set; }
+        public Data.Filtering.CriteriaOperator FilterCriteria { get => criteria; set { criteria = value; Text2.Text = FilterString; FilterChanged2?.Invoke(this, new FilterControlEventArgs()); } }
         public string FilterString { get => ReferenceEquals(FilterCriteria, null) ? "" : FilterCriteria.ToString(); set => FilterCriteria = string.IsNullOrEmpty(value) ? null : Data.Filtering.CriteriaOperator.Parse(value); }
         public FilterColumnCollection FilterColumns { get; } = new FilterColumnCollection();
         public bool ShowOperandTypeIcon { get; set; }
         public bool ShowGroupCommandsIcon { get; set; }
         public bool AllowAggregateEditing2 { get; set; }
+        public bool UseMenuForOperandsAndOperators { get; set; }
         public FilterControlAllowAggregateEditing AllowAggregateEditing { get; set; }
+        public BaseEdit ActiveEditor { get; protected set; }
         public event EventHandler<FilterControlEventArgs> FilterChanged2;
-        public void ApplyFilter() { }
+        public void ApplyFilter() { try { FilterString = Text2.Text; } catch (Exception) { } }
+        ViewInfo.BaseStyleControlViewInfo viewInfo;
+        public ViewInfo.BaseStyleControlViewInfo ViewInfo2 => viewInfo ?? (viewInfo = CreateViewInfo());
+        protected virtual ViewInfo.BaseStyleControlViewInfo CreateViewInfo() => new FilterControlViewInfo(this);
+        protected virtual bool IsHaveToShowPopupEditor() => ActiveEditor == null;
+        protected virtual void InitRepositoryProperties(Repository.RepositoryItem item) { }
+        /// <summary>The menu of the columns a condition can be made on (one item per column the view info offers).</summary>
+        public Utils.Menu.DXMenuItemCollection CreateColumnMenu()
+        {
+            var items = new Utils.Menu.DXMenuItemCollection();
+            IsHaveToShowPopupEditor();
+            (ViewInfo2 as FilterControlViewInfo)?.AddColumnMenuItems(items);
+            return items;
+        }
     }
     public partial class FilterControlEventArgs : EventArgs { }
     public partial class FilterColumnCollection : List<Filtering.FilterColumn> { }
+    /// <summary>The filter editor: the tree control (CreateTreeControl) docked in it.</summary>
     public partial class FilterEditorControl : Control
     {
-        public object SourceControl { get; set; }
-        public Data.Filtering.CriteriaOperator FilterCriteria { get; set; }
-        public string FilterText { get; set; }
+        FilterControl tree;
+        public FilterEditorControl() { }
+        FilterControl Tree { get { if (tree == null) { tree = CreateTreeControl() ?? new FilterControl(); tree.Dock = DockStyle.Fill; tree.UseMenuForOperandsAndOperators = UseMenuForOperandsAndOperators; Controls.Add(tree); } return tree; } }
+        protected virtual FilterControl CreateTreeControl() => new FilterControl();
+        protected override void OnCreateControl() { base.OnCreateControl(); var t = Tree; }
+        public object SourceControl { get => Tree.SourceControl; set => Tree.SourceControl = value; }
+        public Data.Filtering.CriteriaOperator FilterCriteria { get => Tree.FilterCriteria; set { Tree.FilterCriteria = value; FilterChanged?.Invoke(this, new FilterChangedEventArgs()); } }
+        public string FilterString { get => Tree.FilterString; set { Tree.FilterString = value; FilterChanged?.Invoke(this, new FilterChangedEventArgs()); } }
+        public string FilterText { get => FilterString; set => FilterString = value; }
         public bool ShowOperandTypeIcon { get; set; }
-        public bool UseMenuForOperandsAndOperators { get; set; }
+        public bool ShowDateTimeOperators { get; set; }
+        public bool ShowFunctions { get; set; }
+        public bool ShowGroupCommandsIcon { get; set; }
+        public bool ShowIsNullOperatorsForStrings { get; set; }
+        public FilterControlAllowAggregateEditing AllowAggregateEditing { get; set; }
+        bool useMenu;
+        public bool UseMenuForOperandsAndOperators { get => useMenu; set { useMenu = value; if (tree != null) tree.UseMenuForOperandsAndOperators = value; } }
         public bool AllowCustomExpressions { get; set; }
         public FilterEditorViewMode ViewMode { get; set; }
-        public FilterControl FilterControl2 { get; } = new FilterControl();
+        public FilterControl FilterControl2 => Tree;
         public IFilterControl2 FilterControl { get; set; }
         public event FilterTextChangedEventHandler FilterTextChanged;
         public event EventHandler<FilterChangedEventArgs> FilterChanged;
-        public void ApplyFilter() { }
+        public void ApplyFilter() { Tree.ApplyFilter(); FilterTextChanged?.Invoke(this, new FilterTextChangedEventArgs { Text = FilterString, IsValid = true }); }
     }
     public interface IFilterControl2 { }
     public delegate void FilterTextChangedEventHandler(object sender, FilterTextChangedEventArgs e);
     public enum FilterEditorViewMode { Visual, Text, VisualAndText, TextAndVisual }
-    public partial class FilterControlViewInfo { }
+    /// <summary>Builds the column menu of a filter control from its columns.</summary>
+    public partial class FilterControlViewInfo : ViewInfo.BaseStyleControlViewInfo
+    {
+        public FilterControlViewInfo() { }
+        public FilterControlViewInfo(FilterControl control) { OwnerControl = control; }
+        public FilterControl OwnerControl { get; }
+        internal void AddColumnMenuItems(Utils.Menu.DXMenuItemCollection items) { if (OwnerControl != null) foreach (var c in OwnerControl.FilterColumns) AddColumnMenuItem(items, c); }
+        protected virtual void AddColumnMenuItem(Utils.Menu.DXMenuItemCollection menuItems, Data.ITreeSelectableItem selectableItem)
+        {
+            if (selectableItem == null || !(selectableItem.AllowSelect || (selectableItem.Children?.Count ?? 0) > 0)) return;
+            menuItems.Add(new Utils.Menu.DXMenuItem(selectableItem.Text) { Tag = selectableItem });
+        }
+    }
     public partial class PopupBaseForm : Form { public PopupBaseEdit OwnerEdit { get; set; } }
     public partial class PopupLookUpEditForm : PopupBaseForm { }
 }
 namespace DevExpress.XtraEditors.Filtering
 {
-    public partial class FilterColumn { public virtual string FieldName { get; set; } public virtual string ColumnCaption { get; set; } public virtual Type ColumnType { get; set; } public virtual Repository.RepositoryItem ColumnEditor { get; set; } public virtual Image Image { get; set; } public virtual bool IsList => false; }
-    public partial class UnboundFilterColumn : FilterColumn { }
+    /// <summary>A column a filter condition can be made on; as a tree item its text is the caption and its children the related object's columns.</summary>
+    public partial class FilterColumn : Data.IBoundProperty, Data.ITreeSelectableItem
+    {
+        public virtual string FieldName => "";
+        public virtual string ColumnCaption => FieldName;
+        public virtual Type ColumnType => typeof(object);
+        public virtual Repository.RepositoryItem ColumnEditor => null;
+        public virtual Image Image => null;
+        public virtual bool IsList => false;
+        public virtual bool HasChildren => Children.Count > 0;
+        public virtual bool IsAggregate => false;
+        public virtual Data.IBoundProperty Parent { get; set; }
+        public List<FilterColumn> Children { get; } = new List<FilterColumn>();
+        Data.ITreeSelectableItem Data.ITreeSelectableItem.Parent => Parent as Data.ITreeSelectableItem;
+        bool Data.ITreeSelectableItem.AllowSelect => !IsList || IsAggregate;
+        string Data.ITreeSelectableItem.Text => ColumnCaption;
+        List<Data.ITreeSelectableItem> Data.ITreeSelectableItem.Children => Children.ConvertAll(c => (Data.ITreeSelectableItem)c);
+        string Data.IBoundProperty.Name => FieldName;
+        Type Data.IBoundProperty.Type => ColumnType;
+    }
+    public partial class UnboundFilterColumn : FilterColumn
+    {
+        readonly string caption, field; readonly Type type; readonly Repository.RepositoryItem editor;
+        public UnboundFilterColumn() { }
+        public UnboundFilterColumn(string caption, string fieldName, Type columnType, Repository.RepositoryItem editor, FilterColumnClauseClass clauseClass) { this.caption = caption; field = fieldName; type = columnType; this.editor = editor; }
+        public override string FieldName => field ?? "";
+        public override string ColumnCaption => caption ?? FieldName;
+        public override Type ColumnType => type ?? typeof(object);
+        public override Repository.RepositoryItem ColumnEditor => editor;
+    }
+    public enum FilterColumnClauseClass { Generic, String, DateTime, Lookup, Blob }
 }
 namespace DevExpress.XtraEditors.Popup
 {
@@ -103,7 +180,27 @@ namespace DevExpress.XtraEditors.Registrator
 }
 namespace DevExpress.XtraEditors.Design { public partial class ExpressionEditorForm : Form { public ExpressionEditorForm(object contextInstance, object editorControl) { } public string Expression { get; set; } } public class ConditionExpressionEditorForm : ExpressionEditorForm { public ConditionExpressionEditorForm(object a, object b) : base(a, b) { } } }
 namespace DevExpress.XtraEditors.Designer.Utils { }
-namespace DevExpress.XtraEditors.Customization { public partial class CustomizationListBoxBase : ListBox { } }
+namespace DevExpress.XtraEditors.Customization
+{
+    /// <summary>The list of a column chooser: the hidden columns of the form's view; a double click shows the column again.</summary>
+    public partial class CustomizationListBoxBase : ListBox
+    {
+        public CustomizationListBoxBase() { DisplayMember = "Caption"; }
+        public CustomizationListBoxBase(Form customizationForm) : this() { CustomizationForm = customizationForm; DoubleClick += (s, e) => { if (SelectedItem is XtraGrid.Columns.GridColumn c) { c.Visible = true; Populate(); } }; }
+        public Form CustomizationForm { get; }
+        public Controls.BorderStyles BorderStyle2 { get; set; }
+        public new Controls.BorderStyles BorderStyle { get; set; }
+        protected XtraGrid.Views.Grid.GridView View => (CustomizationForm as XtraGrid.Views.Grid.Customization.CustomizationForm)?.View;
+        /// <summary>The items shown; a subclass may leave some out.</summary>
+        protected virtual bool ShowItem(object item) => true;
+        public virtual void Populate()
+        {
+            Items.Clear();
+            var v = View; if (v == null) return;
+            foreach (XtraGrid.Columns.GridColumn c in v.Columns) if (!c.Visible && c.OptionsColumn.ShowInCustomizationForm && ShowItem(c)) Items.Add(c);
+        }
+    }
+}
 namespace DevExpress.XtraEditors.ColorWheel { public partial class ColorWheelForm : Form { public Color SelectedColor { get; set; } public bool IsDefaultColor { get; set; } public object SkinMaskColor { get; set; } public object SkinMaskColor2 { get; set; } public object SkinMaskColorPalette { get; set; } public object SourceLookAndFeel { get; set; } public bool ShowOrderButtons { get; set; } } }
 namespace DevExpress.XtraEditors.Calendar { public partial class CalendarControl : MonthCalendar { public DateTime DateTime { get => SelectionStart; set => SetDate(value); } public object EditValue { get => SelectionStart; set { if (value is DateTime d) SetDate(d); } } } }
 namespace DevExpress.XtraEditors.Windows.Forms { }
@@ -478,7 +575,7 @@ namespace DevExpress.XtraGrid.Views.Card { public partial class CardView : Base.
 namespace DevExpress.XtraGrid.Views.Layout { public partial class LayoutView : Base.ColumnView { protected internal override string ViewName => "LayoutView"; } }
 namespace DevExpress.XtraGrid.Views.Printing { public partial class GridViewPrintInfo { } }
 namespace DevExpress.XtraGrid.Views.BandedGrid.ViewInfo { public partial class BandedGridHitInfo : Grid.ViewInfo.GridHitInfo { } }
-namespace DevExpress.XtraGrid.Views.BandedGrid.Customization { public partial class BandedCustomizationForm : Grid.Customization.CustomizationForm { public BandedCustomizationForm(Grid.GridView v) : base(v) { } } }
+namespace DevExpress.XtraGrid.Views.BandedGrid.Customization { public partial class BandedCustomizationForm : Grid.Customization.CustomizationForm { public BandedCustomizationForm(Grid.GridView v) : base(v) { } protected override void CreateListBox() { base.CreateListBox(); _columns = ActiveListBox; } private XtraEditors.Customization.CustomizationListBoxBase _columns; } }
 namespace DevExpress.XtraGrid.Blending { public partial class XtraGridBlending : Component { public GridControl GridControl { get; set; } public bool Enabled { get; set; } } }
 namespace DevExpress.XtraGrid.Drawing { public partial class GridPainter { } }
 namespace DevExpress.XtraGrid.Designer { }
@@ -493,4 +590,11 @@ namespace DevExpress.Compression
 {
     public partial class ProgressEventArgs : EventArgs { public ProgressEventArgs(double progress) { Progress = progress; } public double Progress { get; } public bool CanContinue { get; set; } = true; }
     public delegate void ProgressEventHandler(object sender, ProgressEventArgs e);
+}
+namespace DevExpress.Data
+{
+    /// <summary>A property a filter or expression is bound to.</summary>
+    public interface IBoundProperty { string Name { get; } System.Type Type { get; } }
+    /// <summary>An item of a tree the user picks from (the filter's column menu).</summary>
+    public interface ITreeSelectableItem { ITreeSelectableItem Parent { get; } bool AllowSelect { get; } string Text { get; } System.Collections.Generic.List<ITreeSelectableItem> Children { get; } }
 }
