@@ -9,6 +9,8 @@ Public Enum EnumDefDir
     Usr = 1
     LokalnyAdresar = 1
     NastaveniaPouzivatela = 1
+    ' Names other files of the program use for these members.
+    Generel = Predvoleny
 End Enum
 
 ''' <summary>

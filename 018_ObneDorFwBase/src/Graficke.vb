@@ -3,6 +3,24 @@ Imports System.Drawing.Drawing2D
 ''' <summary> Kreslenie malých ikon (kruhové a koláčové značky na mapu). </summary>
 Public Class Graficke
 
+    ''' <summary>Tabs of tabbed windows are laid out in several rows (the user's graphic setting).</summary>
+    Public Shared Property MultilineTabs As Boolean
+
+    ''' <summary>Whether two icons show the same picture (same size and pixels); when one is missing the answer is lChybajuceAkoRovnake.</summary>
+    Public Shared Function SuIkonyRovnake(ByVal pIkona1 As Icon, ByVal pIkona2 As Icon, ByVal lChybajuceAkoRovnake As Boolean) As Boolean
+        If pIkona1 Is Nothing OrElse pIkona2 Is Nothing Then Return lChybajuceAkoRovnake
+        If ReferenceEquals(pIkona1, pIkona2) Then Return True
+        If pIkona1.Size <> pIkona2.Size Then Return False
+        Using b1 = pIkona1.ToBitmap(), b2 = pIkona2.ToBitmap()
+            For y = 0 To b1.Height - 1
+                For x = 0 To b1.Width - 1
+                    If b1.GetPixel(x, y) <> b2.GetPixel(x, y) Then Return False
+                Next
+            Next
+        End Using
+        Return True
+    End Function
+
     ''' <summary> Vyplnený kruh danej farby s tmavým okrajom, na priehľadnom pozadí. </summary>
     Public Shared Function VratKruhovuIkonu(ByVal pFarba As Color, ByVal pVelkost As Integer) As Image
         Dim bmp As New Bitmap(pVelkost, pVelkost)

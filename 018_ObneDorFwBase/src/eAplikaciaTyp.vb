@@ -56,4 +56,22 @@ Public Enum eAplikaciaTyp
     Sbk = 1024
     Ucto = 1025
     Web = 1026
+    ' Modules the windows framework names (values above the existing ones, unique).
+    Nedefinovany = Nedefinovana
+    Teho = 2001
+    TechnickeZhodnotenie = 2002
+    InfoLic = 2003
+    CRMAnalyza = 2004
+    Analyza = 2005
+    Dochadzka = 2006
+    KurenskyServis = 2007
+    Doprava = 2008
+    Spedicia = 2009
+    Servis = 2010
+    Sklad = 2011
+    Obchod = 2012
+    PersonalVyhodnotenieStredneVyhodnotenie = 2013
+    PersonalVyhodnotenieUzemneVyhodnotenie = 2014
+    PersonalKompetencnyModel = 2015
+    Nakup = 2016
 End Enum

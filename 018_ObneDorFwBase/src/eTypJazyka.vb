@@ -16,4 +16,13 @@ Public Enum eTypJazyka
     Anglicky = EN
     Nedefinované = XX
     Ostatny = 6
+    ' Names other files of the program use for these members.
+    Cesky = CZ
+    Nemecky = DE
+    Ruski = RU
+    Ziadny = XX
+    Angličtina = EN
+    Primarny = SK
+    Sekundarny = EN
+    Predvolena = SK
 End Enum

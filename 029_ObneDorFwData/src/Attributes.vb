@@ -74,6 +74,8 @@ Public Class TypTabulkyAttribute
     Public Enum Ciselnik
         AnoJe = 1
         NieJe = 0
+        ' Names other files of the program use for these members.
+        Ano = AnoJe
     End Enum
     Public Sub New(lJeCiselnik As Ciselnik)
         JetoCiselnik = lJeCiselnik
@@ -90,6 +92,12 @@ Public Class VXOznacAttribute
         Ziadne = -1
         X = 0
         VX = 1
+        ' Names other files of the program use for these members.
+        Ziadny = Ziadne
+        Nerobi = Ziadne
+        LenX = X
+        Vymena = VX
+        KazdyMaVlastne = 2
     End Enum
     Public Sub New(VXkovyTabulka As TypOznacovaniaVX)
         VXkovy = VXkovyTabulka

@@ -11,4 +11,12 @@ Public Enum EnumSumary
     Max = 4
     <DescriptionEN("Average")>
     Priemer = 5
+    ' Names other files of the program use for these members.
+    ziadny = Nie
+    Bez_sumary = Nie
+    Pocet = Počet
+    Suma = Sum
+    Sucet = Sum
+    Minimova = Min
+    Maximova = Max
 End Enum

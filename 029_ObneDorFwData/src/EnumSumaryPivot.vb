@@ -16,4 +16,22 @@ Public Enum EnumSumaryPivot
     Var = 8
     Varp = 9
     Cust = 10
+    ' Names other files of the program use for these members.
+    ziadny = Žiadny
+    Bez_sumary = Žiadny
+    Pocet = Počet
+    Suma = Sum
+    Sucet = Sum
+    Minimova = Min
+    Maximova = Max
+    Vlastna = Cust
+    StandardDeviation = StdDev
+    Odchylka = StdDev
+    StandardDeviationP = StdDevp
+    Odchylka_n = StdDevp
+    Variancia = Var
+    Variance = Var
+    VarianciaP = Varp
+    Variance_n = Varp
+    Ciselne_pocty_distinct = 11
 End Enum

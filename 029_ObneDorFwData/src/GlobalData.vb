@@ -296,6 +296,24 @@ Public Class GlobalData
         End If
     End Function
 
+    ''' <summary>The class of the objects a data source (collection, server-mode source, view, list) holds; Nothing when unknown.</summary>
+    Public Shared Function GetCollectionObjectType(ByVal DataCollection As Object) As Type
+        If DataCollection Is Nothing Then Return Nothing
+        If TypeOf DataCollection Is XPBaseCollection Then Return DirectCast(DataCollection, XPBaseCollection).ObjectType
+        If TypeOf DataCollection Is XPServerCollectionSource Then Return DirectCast(DataCollection, XPServerCollectionSource).ObjectType
+        If TypeOf DataCollection Is XPView Then Return DirectCast(DataCollection, XPView).ObjectClassInfo?.ClassType
+        If TypeOf DataCollection Is System.ComponentModel.IListSource AndAlso Not TypeOf DataCollection Is System.Collections.IList Then
+            Return GetCollectionObjectType(DirectCast(DataCollection, System.ComponentModel.IListSource).GetList())
+        End If
+        Dim typ As Type = System.Windows.Forms.ListBindingHelper.GetListItemType(DataCollection)
+        If typ Is Nothing OrElse typ Is GetType(Object) Then
+            For Each o In TryCast(DataCollection, System.Collections.IEnumerable)
+                If o IsNot Nothing Then Return o.GetType()
+            Next
+        End If
+        Return If(typ Is GetType(Object), Nothing, typ)
+    End Function
+
     Public Shared Function GetCollectionCriteria(ByVal DataCollection As Object) As CriteriaOperator
         If DataCollection Is Nothing Then
             Return Nothing

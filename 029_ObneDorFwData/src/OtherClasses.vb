@@ -5,6 +5,9 @@ Public Enum InGrid
     Visible = 0
     Hidden = -1
     Never = -2
+    ' Names other files of the program use for these members.
+    Yes = Visible
+    Nikdy = Never
 End Enum
 
 Public Enum eFormatField
@@ -30,4 +33,9 @@ End Enum
 Public Enum eTypSlova
     Jednotné = 0
     Množné = 1
+    ' Names other files of the program use for these members.
+    Jednotne = Jednotné
+    Singular = Jednotné
+    viacSlov = Množné
+    PodlaTriedy = 2
 End Enum

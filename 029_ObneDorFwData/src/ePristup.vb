@@ -12,4 +12,11 @@ Public Enum ePristup
 
     <DescriptionEN("Allowed")>
     Povolené = 1
+    ' Names other files of the program use for these members.
+    Povoleny = Povolené
+    PovolenyPristup = Povolené
+    Povolit = Povolené
+    ZobrazitEditovat = Povolené
+    Zakazany = Zakázané
+    ZakazanyVstup = Zakázané
 End Enum

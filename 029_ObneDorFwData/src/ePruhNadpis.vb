@@ -14,4 +14,9 @@ Public Enum ePruhNadpis
     <System.ComponentModel.Description("Zobrazovať (farebne odlíšený po agendách)")>
     <DescriptionEN("Visible (color-coded agendas)")>
     ZobrazovaťFarbyPoAgendách = 3
+    ' Names other files of the program use for these members.
+    Nie = Nezobrazovať
+    Nezobrazovat = Nezobrazovať
+    Jednoduchy = ZobrazovaťJednofarebný
+    FarbyAplikacie = ZobrazovaťFarbyPoModuloch
 End Enum

@@ -24,4 +24,9 @@ Public Enum eTypVyberu
 
     ' The name part 036 (ObneDor.Fw.Win) uses for the records marked with 'X'.
     Oznacene = 1
+    ' Names other files of the program use for these members.
+    OZNACENEV = Vybrané_symbolom_V
+    VsetkyVgride = Vsetky_zaznamy
+    len_X = Vybrané_symbolom_X
+    Vsetko = Vsetky_zaznamy
 End Enum

@@ -4,4 +4,6 @@
 Public Enum eUowValidacia
     Všetko = 0
     Delete = 1
+    ' Names other files of the program use for these members.
+    CheckVymazat = Delete
 End Enum

@@ -63,4 +63,15 @@ Public Enum eZaokruhlenie
     <DescriptionEN("Do not round")>
     <OrderByValue(11)>
     Nezaokrúhlovať = 999
+    ' Names other files of the program use for these members.
+    cele_Close = Jednotky
+    Cele_Dole = Jednotky
+    Cele_Hore = Jednotky
+    Cele = Jednotky
+    zobrazovat1desatinne = Desatiny
+    form = Stotiny
+    formulare = Tisíciny
+    formulare_4 = Desaťtisíciny
+    formulare_5 = PätDesatinnýchMiest
+    formulare_6 = ŠesťDesatinnýchMiest
 End Enum

@@ -71,6 +71,8 @@ Public Enum EditMod
     Oprava = 1
     Prezeranie = 2
     Kopia = 3
+    ' Names other files of the program use for these members.
+    Edit = Oprava
 End Enum
 
 Public Enum FindMode
@@ -349,4 +351,27 @@ Public Enum eTypTlaceCo
     TlacitZVyberom = 4
     TlacitPriamo = 5
     ExportTo = 6
+End Enum
+
+''' <summary>The choices of the grid's column menu (StruMenuPom.CoRobitTyp), as the menu builds them.</summary>
+Public Enum eVolbyKontextoveho
+    ParametreStlpca = 0
+    ZmazatStlpec = 1
+    ZmazatSumar = 2
+    ResetColumns = 3
+    SaveAsDefaultGridColumns = 4
+    RestoreDefautGridColumns = 5
+    ZrusitNastavenia = 6
+    SaveAsDefaultGridColumnsInfoText = 41
+    DC_SDF = 55
+    SumarnyRiadok = 77
+    ZobrazitNastavenia = 100
+    VlastnostiStlpca = 200
+End Enum
+
+''' <summary>A panel option as stored (GridStatusBar): 1 shown, -1 hidden, 0 as the panel's mode decides.</summary>
+Public Enum Moznosti
+    Skryt = -1
+    Predvolene = 0
+    Zobrazit = 1
 End Enum

@@ -11,6 +11,18 @@ Public Class _frmEditDetail
 
     Public Event AfterSave()
     Public Event BeforeEditObjectSave(ByRef zrusit As Boolean)
+    ''' <summary>Raised once the form has loaded and its saved layout is restored (child panels finish their set-up then).</summary>
+    Public Event PoNacitaniRozlozenia()
+
+    ''' <summary>While True, Escape does not close the form (an editor's popup is using it).</summary>
+    Public Property NoEscape As Boolean
+    ''' <summary>Set by a PredEditFormShow handler: the form is closed without being shown.</summary>
+    Public Property Nepokracuj As Boolean
+    ''' <summary>The number of the copy this form makes when several copies are made in a row.</summary>
+    Public Property CisloKopie As Integer
+    ''' <summary>Edit forms opened from this form's child grids.</summary>
+    Public ReadOnly Property ChildEditForms As New List(Of _frmEditDetail)
+    Private _editCollection As List(Of XPObjectObneDor)
 
     Protected EDP As EditDetailParametre
     Private _editObject As XPObjectObneDor
@@ -139,7 +151,24 @@ Public Class _frmEditDetail
         InitPanels()
         FormLoad()
         If _readOnly Then ZakazOpravuNovy(False, False)
+        RaiseEvent PoNacitaniRozlozenia()
     End Sub
+
+    ''' <summary>The edited object as a one-item list, the data source the form's editors bind to.</summary>
+    Public ReadOnly Property EditCollection As List(Of XPObjectObneDor)
+        Get
+            If _editCollection Is Nothing OrElse (_editCollection.Count > 0 AndAlso _editCollection(0) IsNot _editObject) Then
+                _editCollection = New List(Of XPObjectObneDor)
+                If _editObject IsNot Nothing Then _editCollection.Add(_editObject)
+            End If
+            Return _editCollection
+        End Get
+    End Property
+
+    Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+        If keyData = Keys.Escape AndAlso NoEscape Then Return True
+        Return MyBase.ProcessDialogKey(keyData)
+    End Function
 
     ''' <summary>Saves the object: True when it was stored.</summary>
     Public Overridable Function Uloz(ByVal TypSave As SavedType) As Boolean

@@ -10,6 +10,9 @@ Public Class bPanelData
 
     Private _jePrezeraciMod As Boolean
 
+    ''' <summary>The grid panel this panel is a child of (its rows follow the parent's focused row).</summary>
+    Public ParentPanel As uPanelGrid
+
     ''' <summary>Browse-only panel: nothing may be changed through it.</summary>
     Public Overridable Property jePrezeraciMod As Boolean
         Get

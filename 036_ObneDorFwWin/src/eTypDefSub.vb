@@ -6,4 +6,9 @@ Public Enum eTypDefSub
     Vlastne = 1
     Spolocne = 2
     Defaultne = 3
+    ' Names other files of the program use for these members.
+    Spolocny = Spolocne
+    Vlastny = Vlastne
+    Prednastaveny = Defaultne
+    Preddefinovany = Defaultne
 End Enum

@@ -12,21 +12,18 @@ Imports DevExpress.Xpo
 ''' dates), the wait window, year/period pickers, number formats, file and folder choice, the edit form of
 ''' a persistent class, and the display of broken validation rules.
 ''' </summary>
-Public NotInheritable Class SpolFun
-
-    Private Sub New()
-    End Sub
+Public Module SpolFun
 
 #Region "Binding"
     ''' <summary>The repository item of a lookup given as an editor, a bar item or a repository item.</summary>
-    Private Shared Function LookUpVlastnosti(ByVal editor As Object) As RepositoryItemLookUpEditBase
+    Private Function LookUpVlastnosti(ByVal editor As Object) As RepositoryItemLookUpEditBase
         If TypeOf editor Is LookUpEditBase Then Return CType(editor, LookUpEditBase).Properties
         If TypeOf editor Is BarEditItem Then Return TryCast(CType(editor, BarEditItem).Edit, RepositoryItemLookUpEditBase)
         Return TryCast(editor, RepositoryItemLookUpEditBase)
     End Function
 
     ''' <summary>The object a member path "A.B" ends on, and the last member name; a trailing "!" is dropped.</summary>
-    Private Shared Function Zdroj(ByVal obj As Object, ByRef clen As String) As Object
+    Private Function Zdroj(ByVal obj As Object, ByRef clen As String) As Object
         clen = clen.TrimEnd("!"c)
         If TypeOf obj Is BindingSource OrElse TypeOf obj Is IList OrElse TypeOf obj Is IListSource Then Return obj
         Dim casti = clen.Split("."c)
@@ -39,7 +36,7 @@ Public NotInheritable Class SpolFun
     End Function
 
     ''' <summary>Binds a property of the control to a member of the data source; no source or member: no binding.</summary>
-    Private Shared Sub Naviaz(ByVal ctrl As Object, ByVal vlastnostCtrl As String, ByVal zdrojDat As Object, ByVal clen As String,
+    Private Sub Naviaz(ByVal ctrl As Object, ByVal vlastnostCtrl As String, ByVal zdrojDat As Object, ByVal clen As String,
                               Optional ByVal rezim As DataSourceUpdateMode = DataSourceUpdateMode.OnPropertyChanged)
         Dim c = TryCast(ctrl, Control)
         If c Is Nothing OrElse zdrojDat Is Nothing OrElse String.IsNullOrEmpty(clen) Then Return
@@ -55,13 +52,13 @@ Public NotInheritable Class SpolFun
 
     ''' <summary>Fills a lookup with the rows of lDataSource showing lDisplayMember and the columns lStlpce, and binds its
     ''' value to lDataMember of lEditCollection. A member ending in "!" holds the chosen row itself.</summary>
-    Public Shared Sub BindXpoLookup(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lDataSource As Object, ByVal lDataMember As String,
+    Public Sub BindXpoLookup(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lDataSource As Object, ByVal lDataMember As String,
                                     ByVal lStlpce As String(), Optional ByVal lEditCollection As Object = Nothing, Optional ByVal lSirkaPopup As Integer = 0)
         NastavLookUp(lLookUpEdit, lDisplayMember, lDataSource, lDataMember, lStlpce, lSirkaPopup)
         Naviaz(lLookUpEdit, "EditValue", lEditCollection, lDataMember)
     End Sub
 
-    Private Shared Sub NastavLookUp(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lDataSource As Object, ByVal lDataMember As String,
+    Private Sub NastavLookUp(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lDataSource As Object, ByVal lDataMember As String,
                                     ByVal lStlpce As String(), ByVal lSirkaPopup As Integer)
         Dim p = LookUpVlastnosti(lLookUpEdit)
         If p Is Nothing Then Return
@@ -93,7 +90,7 @@ Public NotInheritable Class SpolFun
         End If
     End Sub
 
-    Public Shared Sub BindXpoLookupBaseLinq(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lQuery As Object, Optional ByVal lValueMember As String = Nothing,
+    Public Sub BindXpoLookupBaseLinq(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lQuery As Object, Optional ByVal lValueMember As String = Nothing,
                                             Optional ByVal lDataMember As String = Nothing, Optional ByVal lStlpce As String() = Nothing,
                                             Optional ByVal lEditCollection As Object = Nothing, Optional ByVal lSirkaPopup As Integer = 0)
         Dim zoznam As New List(Of Object)
@@ -107,7 +104,7 @@ Public NotInheritable Class SpolFun
         If p IsNot Nothing AndAlso Not String.IsNullOrEmpty(lValueMember) Then p.ValueMember = lValueMember
     End Sub
 
-    Public Shared Sub BindXpoLookupView(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lView As Object, ByVal lDataMember As String,
+    Public Sub BindXpoLookupView(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lView As Object, ByVal lDataMember As String,
                                         ByVal lStlpce As String(), Optional ByVal lEditCollection As Object = Nothing, Optional ByVal lSirkaPopup As Integer = 0,
                                         Optional ByVal lVyska As Integer = -1, Optional ByVal lVlastnostEditora As String = "EditValue")
         NastavLookUp(lLookUpEdit, lDisplayMember, lView, lDataMember, lStlpce, lSirkaPopup)
@@ -115,7 +112,7 @@ Public NotInheritable Class SpolFun
     End Sub
 
     ''' <summary>As BindXpoLookupView, the value being the row's Oid.</summary>
-    Public Shared Sub BindXpoLookupViewGuid(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lView As Object, ByVal lDataMember As String,
+    Public Sub BindXpoLookupViewGuid(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lView As Object, ByVal lDataMember As String,
                                             ByVal lStlpce As String(), Optional ByVal lEditCollection As Object = Nothing, Optional ByVal lSirkaPopup As Integer = 0,
                                             Optional ByVal lVyska As Integer = -1)
         NastavLookUp(lLookUpEdit, lDisplayMember, lView, lDataMember, lStlpce, lSirkaPopup)
@@ -124,21 +121,21 @@ Public NotInheritable Class SpolFun
         Naviaz(lLookUpEdit, "EditValue", lEditCollection, lDataMember)
     End Sub
 
-    Public Shared Sub BindXpoGridLookup(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lDataSource As Object, ByVal lDataMember As String,
+    Public Sub BindXpoGridLookup(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lDataSource As Object, ByVal lDataMember As String,
                                         ByVal lStlpce As String(), Optional ByVal lEditCollection As Object = Nothing, Optional ByVal lSirkaPopup As Integer = 0,
                                         Optional ByVal lTextPrazdny As String = "")
         BindXpoLookup(lLookUpEdit, lDisplayMember, lDataSource, lDataMember, lStlpce, lEditCollection, lSirkaPopup)
         If TypeOf lLookUpEdit Is BaseEdit AndAlso Not String.IsNullOrEmpty(lTextPrazdny) Then CType(lLookUpEdit, BaseEdit).Properties.NullText = lTextPrazdny
     End Sub
 
-    Public Shared Sub BindSearchLookUpEdit(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lDataSource As Object, ByVal lDataMember As String,
+    Public Sub BindSearchLookUpEdit(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lDataSource As Object, ByVal lDataMember As String,
                                            ByVal lStlpce As String(), Optional ByVal lEditCollection As Object = Nothing, Optional ByVal lSirkaPopup As Integer = 0,
                                            Optional ByVal lTextPrazdny As String = "")
         BindXpoGridLookup(lLookUpEdit, lDisplayMember, lDataSource, lDataMember, lStlpce, lEditCollection, lSirkaPopup, lTextPrazdny)
     End Sub
 
     ''' <summary>A search lookup over a query (QueryHelper or a query object).</summary>
-    Public Shared Sub BindSearchLookUpEditLinq(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lQuery As Object, ByVal lDataMember As String,
+    Public Sub BindSearchLookUpEditLinq(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lQuery As Object, ByVal lDataMember As String,
                                                ByVal lStlpce As String(), Optional ByVal lEditCollection As Object = Nothing, Optional ByVal lSirkaPopup As Integer = 0,
                                                Optional ByVal lSirkaPopupOkna As Integer = 0)
         If TypeOf lLookUpEdit Is bSearchLookUpEditLinq AndAlso TypeOf lQuery Is QueryHelper Then
@@ -151,26 +148,26 @@ Public NotInheritable Class SpolFun
     End Sub
 
     ''' <summary>Items of an image combo (or rows of a lookup) are the members of an enum; bound to lDataMember of lEditObject.</summary>
-    Public Shared Sub BindImageComboBoxEditEnum(ByVal lEdit As Object, ByVal lTypEnum As Type, Optional ByVal lDataMember As String = Nothing,
+    Public Sub BindImageComboBoxEditEnum(ByVal lEdit As Object, ByVal lTypEnum As Type, Optional ByVal lDataMember As String = Nothing,
                                                 Optional ByVal lEditObject As Object = Nothing, Optional ByVal lPridatPrazdny As Boolean = False)
         If TypeOf lEdit Is ImageComboBoxEdit Then
             Dim ic = CType(lEdit, ImageComboBoxEdit)
             ic.Properties.Items.Clear()
             If lPridatPrazdny Then ic.Properties.Items.Add(New ImageComboBoxItem("", Nothing, -1))
-            For Each v In [Enum].GetValues(lTypEnum)
+            For Each v In HodnotyEnum(lTypEnum)
                 ic.Properties.Items.Add(New ImageComboBoxItem(PopisEnum(lTypEnum, v), v, -1))
             Next
         ElseIf TypeOf lEdit Is RepositoryItemImageComboBox Then
             Dim ri = CType(lEdit, RepositoryItemImageComboBox)
             ri.Items.Clear()
-            For Each v In [Enum].GetValues(lTypEnum)
+            For Each v In HodnotyEnum(lTypEnum)
                 ri.Items.Add(New ImageComboBoxItem(PopisEnum(lTypEnum, v), v, -1))
             Next
         Else
             Dim p = LookUpVlastnosti(lEdit)
             If p IsNot Nothing Then
                 Dim hodnoty As New List(Of KeyValuePair(Of Object, String))
-                For Each v In [Enum].GetValues(lTypEnum)
+                For Each v In HodnotyEnum(lTypEnum)
                     hodnoty.Add(New KeyValuePair(Of Object, String)(v, PopisEnum(lTypEnum, v)))
                 Next
                 p.DataSource = hodnoty
@@ -189,22 +186,28 @@ Public NotInheritable Class SpolFun
     End Sub
 
     ''' <summary>The text of an enum member: its Description attribute, else its name.</summary>
-    Private Shared Function PopisEnum(ByVal lTypEnum As Type, ByVal v As Object) As String
-        Dim f = lTypEnum.GetField([Enum].GetName(lTypEnum, v))
+    Private Function PopisEnum(ByVal lTypEnum As Type, ByVal v As Object) As String
+        ' The first member declared with the value names it (later members may be other names of it).
+        Dim f = lTypEnum.GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static).FirstOrDefault(Function(x) x.GetValue(Nothing).Equals(v))
         Dim d = If(f Is Nothing, Nothing, CType(Attribute.GetCustomAttribute(f, GetType(DescriptionAttribute)), DescriptionAttribute))
-        Return If(d IsNot Nothing, d.Description, v.ToString())
+        Return If(d IsNot Nothing, d.Description, If(f Is Nothing, v.ToString(), f.Name))
     End Function
 
-    Public Shared Sub BindRadioGroupWithEnum(ByVal lRadio As RadioGroup, ByVal lTypEnum As Type, Optional ByVal lDataMember As Object = Nothing, Optional ByVal lEditObject As Object = Nothing)
+    ''' <summary>The values of an enum, each once.</summary>
+    Private Function HodnotyEnum(ByVal lTypEnum As Type) As IEnumerable(Of Object)
+        Return [Enum].GetValues(lTypEnum).Cast(Of Object)().Distinct()
+    End Function
+
+    Public Sub BindRadioGroupWithEnum(ByVal lRadio As RadioGroup, ByVal lTypEnum As Type, Optional ByVal lDataMember As Object = Nothing, Optional ByVal lEditObject As Object = Nothing)
         lRadio.Properties.Items.Clear()
-        For Each v In [Enum].GetValues(lTypEnum)
+        For Each v In HodnotyEnum(lTypEnum)
             lRadio.Properties.Items.Add(New RadioGroupItem(v, PopisEnum(lTypEnum, v)))
         Next
         If TypeOf lDataMember Is String Then Naviaz(lRadio, "EditValue", lEditObject, CStr(lDataMember))
     End Sub
 
     ''' <summary>Text editor bound to a member; 4 and 5 argument forms bind to the collection (or the object) given.</summary>
-    Public Shared Sub BindXpoTextEdit(ByVal lEdit As Object, ByVal lDataMember As String, ByVal lEditCollection As Object, Optional ByVal lEditObject As Object = Nothing,
+    Public Sub BindXpoTextEdit(ByVal lEdit As Object, ByVal lDataMember As String, ByVal lEditCollection As Object, Optional ByVal lEditObject As Object = Nothing,
                                       Optional ByVal lMaxDlzka As Boolean = True)
         Naviaz(lEdit, "EditValue", If(lEditCollection, lEditObject), lDataMember)
         If lMaxDlzka AndAlso TypeOf lEdit Is TextEdit AndAlso TypeOf lEditObject Is XPObjectObneDor Then
@@ -217,22 +220,22 @@ Public NotInheritable Class SpolFun
         End If
     End Sub
 
-    Public Shared Sub BindXpoCheckEdit(ByVal lEdit As Object, ByVal lDataMember As String, ByVal lEditObject As Object)
+    Public Sub BindXpoCheckEdit(ByVal lEdit As Object, ByVal lDataMember As String, ByVal lEditObject As Object)
         Naviaz(lEdit, "EditValue", lEditObject, lDataMember)
     End Sub
 
-    Public Shared Sub BindXpoData(ByVal lEdit As Object, ByVal lEditObject As Object, ByVal lDataMember As String)
+    Public Sub BindXpoData(ByVal lEdit As Object, ByVal lEditObject As Object, ByVal lDataMember As String)
         Naviaz(lEdit, "EditValue", lEditObject, lDataMember)
     End Sub
 
-    Public Shared Sub BindXpoDateEdit(ByVal lEdit As Object, ByVal lDataMember As String, ByVal lEditCollection As Object, ByVal lEditObject As Object,
+    Public Sub BindXpoDateEdit(ByVal lEdit As Object, ByVal lDataMember As String, ByVal lEditCollection As Object, ByVal lEditObject As Object,
                                       Optional ByVal lPredvolba As Object = Nothing, Optional ByVal rezim As DataSourceUpdateMode = DataSourceUpdateMode.OnPropertyChanged)
         Naviaz(lEdit, "EditValue", If(lEditCollection, lEditObject), lDataMember, rezim)
         If TypeOf lPredvolba Is Date AndAlso TypeOf lEdit Is BaseEdit AndAlso CType(lEdit, BaseEdit).EditValue Is Nothing Then CType(lEdit, BaseEdit).EditValue = lPredvolba
     End Sub
 
     ''' <summary>A checked combo whose items are the rows of lDataSource; the checked values are bound to lDataMember.</summary>
-    Public Shared Sub BindCheckedComboBox(ByVal lEdit As CheckedComboBoxEdit, ByVal lDataSource As Object, ByVal lDisplayMember As String, ByVal lValueMember As String,
+    Public Sub BindCheckedComboBox(ByVal lEdit As CheckedComboBoxEdit, ByVal lDataSource As Object, ByVal lDisplayMember As String, ByVal lValueMember As String,
                                           Optional ByVal lDataMember As String = Nothing, Optional ByVal lEditObject As Object = Nothing)
         lEdit.Properties.Items.Clear()
         If lDataSource IsNot Nothing Then
@@ -244,23 +247,23 @@ Public NotInheritable Class SpolFun
         Naviaz(lEdit, "EditValue", lEditObject, lDataMember)
     End Sub
 
-    Public Shared Sub BindEnumCheckedComboBox(ByVal lEdit As CheckedComboBoxEdit, ByVal lTypEnum As Type, ByVal lDataMember As String, ByVal lEditObject As Object)
+    Public Sub BindEnumCheckedComboBox(ByVal lEdit As CheckedComboBoxEdit, ByVal lTypEnum As Type, ByVal lDataMember As String, ByVal lEditObject As Object)
         lEdit.Properties.Items.Clear()
-        For Each v In [Enum].GetValues(lTypEnum)
+        For Each v In HodnotyEnum(lTypEnum)
             lEdit.Properties.Items.Add(New CheckedListBoxItem(v, PopisEnum(lTypEnum, v)))
         Next
         Naviaz(lEdit, "EditValue", lEditObject, lDataMember)
     End Sub
 
     ''' <summary>Removes every binding of the control.</summary>
-    Public Shared Sub ZrusBinding(ByVal ctrl As Control)
+    Public Sub ZrusBinding(ByVal ctrl As Control)
         ctrl.DataBindings.Clear()
     End Sub
 #End Region
 
 #Region "Wait window"
     ''' <summary>Shows (True) or takes away (False) the wait window with the text; "PS"/"ČP" stand for the default texts.</summary>
-    Public Shared Sub WaitForStartApp(Optional ByVal lZobrazit As Boolean = False, Optional ByVal lText As Object = "PS", Optional ByVal lNadpis As String = "ČP",
+    Public Sub WaitForStartApp(Optional ByVal lZobrazit As Boolean = False, Optional ByVal lText As Object = "PS", Optional ByVal lNadpis As String = "ČP",
                                       Optional ByVal lParent As Form = Nothing, Optional ByVal lPoloha As Point = Nothing, Optional ByVal lBezNadpisu As Boolean = False)
         If Not lZobrazit Then
             Info.Cakaj(False)
@@ -274,7 +277,7 @@ Public NotInheritable Class SpolFun
 
 #Region "Editors"
     ''' <summary>With lNoUpDown the Up/Down keys move to the previous/next control instead of changing the value.</summary>
-    Public Shared Sub ModifyUpDown(ByVal e As KeyEventArgs, Optional ByVal lNoUpDown As Boolean = True)
+    Public Sub ModifyUpDown(ByVal e As KeyEventArgs, Optional ByVal lNoUpDown As Boolean = True)
         If Not lNoUpDown OrElse e Is Nothing Then Return
         If e.KeyCode <> Keys.Up AndAlso e.KeyCode <> Keys.Down Then Return
         If e.Modifiers <> Keys.None Then Return
@@ -290,7 +293,7 @@ Public NotInheritable Class SpolFun
     End Sub
 
     ''' <summary>A read-only editor gets the read-only colours unless lPonechatFarby keeps its normal ones.</summary>
-    Public Shared Sub SetReadonlyColors(ByVal lEdit As BaseEdit, ByVal lPonechatFarby As Boolean)
+    Public Sub SetReadonlyColors(ByVal lEdit As BaseEdit, ByVal lPonechatFarby As Boolean)
         If lEdit Is Nothing Then Return
         If lEdit.Properties.ReadOnly AndAlso Not lPonechatFarby Then
             lEdit.Properties.AppearanceReadOnly.BackColor = SystemColors.Control
@@ -302,12 +305,12 @@ Public NotInheritable Class SpolFun
     End Sub
 
     ''' <summary>Number format with the given count of decimal places, e.g. 2 gives "# ### ##0.00".</summary>
-    Public Shared Function NastavFormatCisla(ByVal PocetDesatinnychMiest As Integer) As String
+    Public Function NastavFormatCisla(ByVal PocetDesatinnychMiest As Integer) As String
         Return "# ### ##0." & Retazce.Replicate("0", PocetDesatinnychMiest)
     End Function
 
     ''' <summary>The word for a count of records: 1 záznam, 2-4 záznamy, else záznamov.</summary>
-    Public Shared Function ZaznamySlovom(ByVal lPocet As Integer) As String
+    Public Function ZaznamySlovom(ByVal lPocet As Integer) As String
         Select Case Math.Abs(lPocet)
             Case 1
                 Return "záznam"
@@ -319,7 +322,7 @@ Public NotInheritable Class SpolFun
     End Function
 
     ''' <summary>A fore colour readable on the back colour: kept when the contrast is enough, else black or white.</summary>
-    Public Shared Function UpravKontrast(ByVal lFore As Color, ByVal lBack As Color, ByVal lMinRozdiel As Integer) As Color
+    Public Function UpravKontrast(ByVal lFore As Color, ByVal lBack As Color, ByVal lMinRozdiel As Integer) As Color
         If lBack.IsEmpty OrElse lBack.A = 0 Then Return lFore
         Dim jasB = Jas(lBack)
         Dim jasF = If(lFore.IsEmpty, 0, Jas(lFore))
@@ -328,12 +331,12 @@ Public NotInheritable Class SpolFun
         Return If(jasB > 128, Color.Black, Color.White)
     End Function
 
-    Private Shared Function Jas(c As Color) As Integer
+    Private Function Jas(c As Color) As Integer
         Return CInt((c.R * 299 + c.G * 587 + c.B * 114) / 1000)
     End Function
 
     ''' <summary>A grey copy of the image (for inactive tabs/windows).</summary>
-    Public Shared Function VratCiernoBielyObrazok(ByVal lObrazok As Image) As Image
+    Public Function VratCiernoBielyObrazok(ByVal lObrazok As Image) As Image
         If lObrazok Is Nothing Then Return Nothing
         Dim bmp As New Bitmap(lObrazok.Width, lObrazok.Height)
         Using g = Graphics.FromImage(bmp)
@@ -348,7 +351,7 @@ Public NotInheritable Class SpolFun
         Return bmp
     End Function
 
-    Public Shared Function GetIconFromBitmap(ByVal lObrazok As Image) As Icon
+    Public Function GetIconFromBitmap(ByVal lObrazok As Image) As Icon
         If lObrazok Is Nothing Then Return Nothing
         Using bmp As New Bitmap(lObrazok)
             Return Icon.FromHandle(bmp.GetHicon())
@@ -356,7 +359,7 @@ Public NotInheritable Class SpolFun
     End Function
 
     ''' <summary>Places the form at lPoloha, kept inside the screen it falls on.</summary>
-    Public Shared Sub CalculateFormPosition(ByVal lForm As Form, ByVal lPoloha As Point)
+    Public Sub CalculateFormPosition(ByVal lForm As Form, ByVal lPoloha As Point)
         Dim obrazovka = Screen.FromPoint(lPoloha).WorkingArea
         Dim x = Math.Max(obrazovka.Left, Math.Min(lPoloha.X, obrazovka.Right - lForm.Width))
         Dim y = Math.Max(obrazovka.Top, Math.Min(lPoloha.Y, obrazovka.Bottom - lForm.Height))
@@ -364,14 +367,14 @@ Public NotInheritable Class SpolFun
         lForm.Location = New Point(x, y)
     End Sub
 
-    Public Shared Sub DebugPrint(ByVal lText As String, Optional ByVal lKategoria As String = Nothing)
+    Public Sub DebugPrint(ByVal lText As String, Optional ByVal lKategoria As String = Nothing)
         If lKategoria Is Nothing Then Debug.WriteLine(lText) Else Debug.WriteLine(lText, lKategoria)
     End Sub
 #End Region
 
 #Region "Years and periods"
     ''' <summary>The repository item of a year/period picker (bar item, lookup or repository item).</summary>
-    Private Shared Sub NaplnPicker(ByVal lEditor As Object, ByVal dt As DataTable, ByVal lClen As String, ByVal lHodnota As Object)
+    Private Sub NaplnPicker(ByVal lEditor As Object, ByVal dt As DataTable, ByVal lClen As String, ByVal lHodnota As Object)
         Dim p = LookUpVlastnosti(lEditor)
         If p IsNot Nothing Then
             p.DataSource = dt
@@ -393,16 +396,16 @@ Public NotInheritable Class SpolFun
     End Sub
 
     ''' <summary>Fills the picker with the data environment's years (newest first) and chooses lRok.</summary>
-    Public Shared Sub NastavRoky(ByRef dt As DataTable, ByVal lEditor As Object, ByVal lRoky As Dictionary(Of String, AppRok), ByVal lRok As String,
+    Public Sub NastavRoky(ByRef dt As DataTable, ByVal lEditor As Object, ByVal lRoky As Dictionary(Of String, AppRok), ByVal lRok As String,
                                  Optional ByVal lAplikaciaData As Object = Nothing)
         NaplnRoky(dt, lEditor, lRoky, lRok, False)
     End Sub
 
-    Public Shared Sub NastavRokyChronologicky(ByRef dt As DataTable, ByVal lEditor As Object, ByVal lRoky As Dictionary(Of String, AppRok), ByVal lRok As String)
+    Public Sub NastavRokyChronologicky(ByRef dt As DataTable, ByVal lEditor As Object, ByVal lRoky As Dictionary(Of String, AppRok), ByVal lRok As String)
         NaplnRoky(dt, lEditor, lRoky, lRok, True)
     End Sub
 
-    Private Shared Sub NaplnRoky(ByRef dt As DataTable, ByVal lEditor As Object, ByVal lRoky As Dictionary(Of String, AppRok), ByVal lRok As String, ByVal chronologicky As Boolean)
+    Private Sub NaplnRoky(ByRef dt As DataTable, ByVal lEditor As Object, ByVal lRoky As Dictionary(Of String, AppRok), ByVal lRok As String, ByVal chronologicky As Boolean)
         dt = New DataTable("Roky")
         dt.Columns.Add("Rok", GetType(String))
         dt.Columns.Add("Popis", GetType(String))
@@ -416,7 +419,7 @@ Public NotInheritable Class SpolFun
     End Sub
 
     ''' <summary>Fills the picker with the periods 1..(count of the year's periods), with period 0 (opening state) when lSNulovym.</summary>
-    Public Shared Sub NastavObdobia(ByRef dt As DataTable, ByVal lEditor As Object, ByVal lObdobie As Integer, ByVal lSNulovym As Boolean, Optional ByVal lAppRok As AppRok = Nothing)
+    Public Sub NastavObdobia(ByRef dt As DataTable, ByVal lEditor As Object, ByVal lObdobie As Integer, ByVal lSNulovym As Boolean, Optional ByVal lAppRok As AppRok = Nothing)
         dt = New DataTable("Obdobia")
         dt.Columns.Add("Obdobie", GetType(Integer))
         dt.Columns.Add("Popis", GetType(String))
@@ -429,7 +432,7 @@ Public NotInheritable Class SpolFun
     End Sub
 
     ''' <summary>The year item's tooltip tells the year and period worked in.</summary>
-    Public Shared Sub NastavSuperToolTipROT(ByVal lRot As AppRokObdobieTyp, ByVal lItem As BarItem, ByVal lSObdobim As Boolean, ByVal lNedavatMesiacDoTextu As Boolean)
+    Public Sub NastavSuperToolTipROT(ByVal lRot As AppRokObdobieTyp, ByVal lItem As BarItem, ByVal lSObdobim As Boolean, ByVal lNedavatMesiacDoTextu As Boolean)
         If lRot Is Nothing OrElse lItem Is Nothing Then Return
         Dim tip As New DevExpress.Utils.SuperToolTip
         tip.Items.Add(New DevExpress.Utils.ToolTipTitleItem With {.Text = "Rok: " & If(lRot.AppRok Is Nothing, "", lRot.AppRok.Rok)})
@@ -439,7 +442,7 @@ Public NotInheritable Class SpolFun
     End Sub
 
     ''' <summary>The year editor stands out (red) while the year worked in is not the current calendar year.</summary>
-    Public Shared Sub SetBarEditItemRokColor(ByVal lRot As AppRokObdobieTyp, ByVal lEdit As RepositoryItem)
+    Public Sub SetBarEditItemRokColor(ByVal lRot As AppRokObdobieTyp, ByVal lEdit As RepositoryItem)
         If lRot Is Nothing OrElse lEdit Is Nothing Then Return
         Dim inyRok = lRot.AppRok IsNot Nothing AndAlso Not lRot.AppRok.ObsahujeDatum(Date.Today)
         lEdit.Appearance.BackColor = If(inyRok, Color.MistyRose, Color.Empty)
@@ -448,9 +451,9 @@ Public NotInheritable Class SpolFun
 #End Region
 
 #Region "Sort of pick lists"
-    Private Shared ReadOnly UlozeneTriedenie As New Dictionary(Of String, KeyValuePair(Of String, DevExpress.Data.ColumnSortOrder))
+    Private ReadOnly UlozeneTriedenie As New Dictionary(Of String, KeyValuePair(Of String, DevExpress.Data.ColumnSortOrder))
 
-    Private Shared Function KlucTriedenia(ByVal lAplikaciaData As Object, ByVal lTyp As Type) As String
+    Private Function KlucTriedenia(ByVal lAplikaciaData As Object, ByVal lTyp As Type) As String
         Dim uziv As String = ""
         Try
             If TypeOf lAplikaciaData Is AplikaciaData Then uziv = CType(lAplikaciaData, AplikaciaData).AktualnyUzivatel?.LoginMeno
@@ -460,13 +463,13 @@ Public NotInheritable Class SpolFun
     End Function
 
     ''' <summary>Remembers the column a pick list of type lTyp was sorted by.</summary>
-    Public Shared Sub WriteStlpceSort(ByVal lStlpec As GridColumn, ByVal lAplikaciaData As Object, ByVal lTyp As Type)
+    Public Sub WriteStlpceSort(ByVal lStlpec As GridColumn, ByVal lAplikaciaData As Object, ByVal lTyp As Type)
         If lStlpec Is Nothing OrElse lTyp Is Nothing Then Return
         UlozeneTriedenie(KlucTriedenia(lAplikaciaData, lTyp)) = New KeyValuePair(Of String, DevExpress.Data.ColumnSortOrder)(lStlpec.FieldName, lStlpec.SortOrder)
     End Sub
 
     ''' <summary>Sorts the pick list of the editor by the column remembered for lTyp.</summary>
-    Public Shared Sub ReadStlpceSort(ByVal lEdit As Object, ByVal lAplikaciaData As Object, ByVal lTyp As Type)
+    Public Sub ReadStlpceSort(ByVal lEdit As Object, ByVal lAplikaciaData As Object, ByVal lTyp As Type)
         Dim t As KeyValuePair(Of String, DevExpress.Data.ColumnSortOrder)
         If Not UlozeneTriedenie.TryGetValue(KlucTriedenia(lAplikaciaData, lTyp), t) Then Return
         Dim p = LookUpVlastnosti(lEdit)
@@ -483,7 +486,7 @@ Public NotInheritable Class SpolFun
 
 #Region "Files, folders, web"
     ''' <summary>Asks for a file to save: lNazov proposed in lAdresar, lFilter the file types; "" when cancelled.</summary>
-    Public Shared Function GetFileName(Optional ByVal lNazov As String = "", Optional ByVal lPripona As String = "", Optional ByVal lFilter As String = "",
+    Public Function GetFileName(Optional ByVal lNazov As String = "", Optional ByVal lPripona As String = "", Optional ByVal lFilter As String = "",
                                        Optional ByVal lAdresar As String = "") As String
         Using d As New SaveFileDialog
             d.FileName = lNazov
@@ -502,7 +505,7 @@ Public NotInheritable Class SpolFun
     End Function
 
     ''' <summary>Asks for a folder, starting at lStart; lStart when cancelled.</summary>
-    Public Shared Function FindDirectory(ByVal lStart As String, ByVal lPopis As String) As String
+    Public Function FindDirectory(ByVal lStart As String, ByVal lPopis As String) As String
         Using d As New FolderBrowserDialog
             d.Description = lPopis
             If Not String.IsNullOrEmpty(lStart) AndAlso IO.Directory.Exists(lStart) Then d.SelectedPath = lStart
@@ -512,7 +515,7 @@ Public NotInheritable Class SpolFun
     End Function
 
     ''' <summary>Asks for a folder; "" when cancelled.</summary>
-    Public Shared Function VyberPriecinok(ByVal lPopis As String, ByVal lStart As String) As String
+    Public Function VyberPriecinok(ByVal lPopis As String, ByVal lStart As String) As String
         Using d As New FolderBrowserDialog
             d.Description = lPopis
             If Not String.IsNullOrEmpty(lStart) AndAlso IO.Directory.Exists(lStart) Then d.SelectedPath = lStart
@@ -522,7 +525,7 @@ Public NotInheritable Class SpolFun
     End Function
 
     ''' <summary>Opens the address in the browser ("default": the system's).</summary>
-    Public Shared Sub NavigateWebURL(ByVal lUrl As String, ByVal lPrehliadac As String)
+    Public Sub NavigateWebURL(ByVal lUrl As String, ByVal lPrehliadac As String)
         If String.IsNullOrWhiteSpace(lUrl) Then Return
         Try
             If String.IsNullOrEmpty(lPrehliadac) OrElse lPrehliadac = "default" Then
@@ -536,7 +539,7 @@ Public NotInheritable Class SpolFun
     End Sub
 
     ''' <summary>Whether the Visual FoxPro OLE DB provider is installed; tells the user when it is not and lHlasit.</summary>
-    Public Shared Function DetectVFPOLEDB(ByVal lHlasit As Boolean) As Boolean
+    Public Function DetectVFPOLEDB(ByVal lHlasit As Boolean) As Boolean
         Dim je As Boolean = False
         Try
             je = Type.GetTypeFromProgID("VFPOLEDB.1") IsNot Nothing OrElse Type.GetTypeFromProgID("VFPOLEDB") IsNot Nothing
@@ -548,17 +551,17 @@ Public NotInheritable Class SpolFun
     End Function
 
     <DllImport("kernel32.dll")>
-    Public Shared Function GetConsoleWindow() As IntPtr
+    Public Function GetConsoleWindow() As IntPtr
     End Function
 
     <DllImport("user32.dll")>
-    Public Shared Function ShowWindow(ByVal hWnd As IntPtr, ByVal nCmdShow As Integer) As Boolean
+    Public Function ShowWindow(ByVal hWnd As IntPtr, ByVal nCmdShow As Integer) As Boolean
     End Function
 #End Region
 
 #Region "Objects"
-    ''' <summary>The edit form registered for a persistent class: its (or a base class's) Shared field EditForm.</summary>
-    Public Shared Function GetEditForm(Optional ByVal lSession As Object = Nothing, Optional ByVal lTyp As Type = Nothing) As Type
+    ''' <summary>The edit form registered for a persistent class: its (or a base class's) field EditForm.</summary>
+    Public Function GetEditForm(Optional ByVal lSession As Object = Nothing, Optional ByVal lTyp As Type = Nothing) As Type
         Dim t = lTyp
         While t IsNot Nothing
             Dim f = t.GetField("EditForm", Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.DeclaredOnly)
@@ -572,7 +575,7 @@ Public NotInheritable Class SpolFun
     End Function
 
     ''' <summary>Shows the validation messages gathered in the unit of work, headed by lText.</summary>
-    Public Shared Sub ZobrazitPorusenePravidla(ByVal lUow As UnitOfWorkSun, Optional ByVal lText As String = "")
+    Public Sub ZobrazitPorusenePravidla(ByVal lUow As UnitOfWorkSun, Optional ByVal lText As String = "")
         If lUow Is Nothing Then Return
         Dim riadky As New List(Of String)
         If Not String.IsNullOrEmpty(lText) Then riadky.Add(lText)
@@ -582,7 +585,7 @@ Public NotInheritable Class SpolFun
     End Sub
 
     ''' <summary>Shows the broken rules gathered per record (each list: a record's text, then its messages).</summary>
-    Public Shared Sub ZobrazitZoznamPorusenychPravidiel(ByVal lZoznam As List(Of List(Of String)), ByVal lUowAleboText As Object, Optional ByVal lText As String = "")
+    Public Sub ZobrazitZoznamPorusenychPravidiel(ByVal lZoznam As List(Of List(Of String)), ByVal lUowAleboText As Object, Optional ByVal lText As String = "")
         If lZoznam Is Nothing OrElse lZoznam.Count = 0 Then Return
         Dim riadky As New List(Of String)
         If TypeOf lUowAleboText Is String AndAlso CStr(lUowAleboText) <> "" Then riadky.Add(CStr(lUowAleboText))
@@ -594,4 +597,4 @@ Public NotInheritable Class SpolFun
     End Sub
 #End Region
 
-End Class
+End Module
