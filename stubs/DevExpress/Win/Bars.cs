@@ -684,7 +684,8 @@ namespace DevExpress.XtraBars
         public int GetNewItemId() => MaxItemId++;
         public void SetPopupContextMenu(Control c, PopupMenu menu) { if (c != null && menu != null) c.MouseUp += (s, e) => { if (e.Button == MouseButtons.Right) menu.ShowPopup(c.PointToScreen(e.Location)); }; }
         public PopupMenu GetPopupContextMenu(Control c) => null;
-        public object InternalGetService(Type t) => null;
+        ViewInfo.BarSelectionInfo selectionInfo;
+        public object InternalGetService(Type t) => t == typeof(ViewInfo.BarSelectionInfo) ? (selectionInfo ?? (selectionInfo = new ViewInfo.BarSelectionInfo())) : null;
         public void SelectLink(BarItemLink l) { }
         public void CloseMenus() { }
         public BarDockControl GetDockControl(BarDockStyle style)

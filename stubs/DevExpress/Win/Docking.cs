@@ -505,7 +505,7 @@ namespace DevExpress.XtraBars.Alerter
 namespace DevExpress.XtraBars.Helpers { public static partial class SkinHelper { public static void InitSkinPopupMenu(PopupMenu menu) { } public static void InitSkinGallery(object gallery) { } public static void InitSkinPaletteGallery(object gallery) { } } }
 namespace DevExpress.XtraBars.Controls { public static partial class Animator { public static bool AllowFadeAnimation { get; set; } = true; } }
 namespace DevExpress.XtraBars.Localization { public partial class BarLocalizer { public static BarLocalizer Active { get; set; } = new BarLocalizer(); } }
-namespace DevExpress.XtraBars.ViewInfo { public partial class BarLinkViewInfo { public BarItemLink Link { get; set; } public Rectangle Bounds { get; set; } } public class BarButtonLinkViewInfo : BarLinkViewInfo { } public class BarControlViewInfo { } }
+namespace DevExpress.XtraBars.ViewInfo { public partial class BarLinkViewInfo { public BarItemLink Link { get; set; } public Rectangle Bounds { get; set; } } public class BarButtonLinkViewInfo : BarLinkViewInfo { } public partial class BarControlViewInfo { public Bar Bar { get; set; } } }
 namespace DevExpress.XtraBars.Painters { public partial class BarPainter { public virtual void DrawBackground(Utils.Drawing.GraphicsInfoArgs e, ViewInfo.BarControlViewInfo info, object sourceInfo) { } protected virtual void DrawLink(Utils.Drawing.GraphicsInfoArgs e, ViewInfo.BarControlViewInfo viewInfo, ViewInfo.BarLinkViewInfo item) { } } public class SkinBarPainter : BarPainter { public SkinBarPainter(object paintStyle) { } } }
 namespace DevExpress.XtraBars.Styles { public partial class BarManagerPaintStyle { } }
 namespace DevExpress.XtraBars.Commands { public partial class BarItemCommand { } }

@@ -305,12 +305,19 @@ namespace DevExpress.XtraGrid.Columns
         public bool FilterBySortField2 { get; set; }
         public DefaultBoolean FilterBySortField { get; set; }
     }
-    public partial class GridColumnSummaryItem
+    public partial class GridColumnSummaryItem : GridSummaryItem
     {
         public GridColumnSummaryItem() { }
         public GridColumnSummaryItem(SummaryItemType type) { SummaryType = type; }
         public GridColumnSummaryItem(SummaryItemType type, string fieldName, string displayFormat) { SummaryType = type; FieldName = fieldName; DisplayFormat = displayFormat; }
         public GridColumnSummaryItem(SummaryItemType type, string fieldName, string displayFormat, object tag) : this(type, fieldName, displayFormat) { Tag = tag; }
+    }
+}
+namespace DevExpress.XtraGrid
+{
+    /// <summary>A summary of a column or of a group: its kind, field, format and value.</summary>
+    public partial class GridSummaryItem
+    {
         public SummaryItemType SummaryType { get; set; } = SummaryItemType.None;
         public string FieldName { get; set; }
         public string DisplayFormat { get; set; }
@@ -320,6 +327,9 @@ namespace DevExpress.XtraGrid.Columns
         public void SetSummary(SummaryItemType type, string format) { SummaryType = type; DisplayFormat = format; }
         public string GetDisplayText(object value, bool b = false) => string.IsNullOrEmpty(DisplayFormat) ? Convert.ToString(value) : string.Format(DisplayFormat, value);
     }
+}
+namespace DevExpress.XtraGrid.Columns
+{
     public partial class GridColumnSummaryItemCollection : List<GridColumnSummaryItem>
     {
         public GridColumnSummaryItem Add(SummaryItemType type, string fieldName, string displayFormat) { var s = new GridColumnSummaryItem(type, fieldName, displayFormat); Add(s); return s; }

@@ -74,10 +74,11 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridGroupSummaryItem(SummaryItemType type, string fieldName, GridColumn showInColumn, string displayFormat) : base(type, fieldName, displayFormat) { ShowInGroupColumnFooter = showInColumn; }
         public GridColumn ShowInGroupColumnFooter { get; set; }
     }
-    public partial class GridGroupSummaryItemCollection : List<GridGroupSummaryItem>
+    public partial class GridGroupSummaryItemCollection : List<GridSummaryItem>
     {
         public GridGroupSummaryItem Add(SummaryItemType type, string fieldName, GridColumn showInColumn, string displayFormat) { var s = new GridGroupSummaryItem(type, fieldName, showInColumn, displayFormat); Add(s); return s; }
         public GridGroupSummaryItem Add(SummaryItemType type, string fieldName, GridColumn showInColumn) => Add(type, fieldName, showInColumn, "");
+        public GridGroupSummaryItem Add(SummaryItemType type, string fieldName) => Add(type, fieldName, null, "");
         public void AddRange(GridGroupSummaryItem[] items) => base.AddRange(items);
     }
     public partial class RowCellStyleEventArgs : EventArgs
@@ -415,7 +416,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridHitInfo CalcHitInfo(int x, int y) => CalcHitInfo(new Point(x, y));
         public BaseViewInfo GetViewInfo() => new ViewInfo.GridViewInfo(this);
         public override void MakeRowVisible(int rowHandle, bool invalidate) { var d = Dgv; if (d != null && rowHandle >= 0 && rowHandle < d.RowCount) try { d.FirstDisplayedScrollingRowIndex = rowHandle; } catch { } }
-        public bool IsRowVisible(int rowHandle) => IsValidRowHandle(rowHandle) ? true : false;
         public void MakeColumnVisible(GridColumn c) { }
         public override void BestFitColumns() { Dgv?.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells); }
         public void ExpandAllGroups() { }
@@ -521,7 +521,7 @@ namespace DevExpress.XtraGrid.Views.Grid.Customization
         protected virtual XtraEditors.Customization.CustomizationListBoxBase CreateCustomizationListBox() => new XtraEditors.Customization.CustomizationListBoxBase(this);
     }
 }
-namespace DevExpress.XtraGrid.Views.Grid.Handler { public partial class GridHandler : Base.Handler.BaseViewHandler { public GridHandler(Grid.GridView v) : base(v) { } protected override void OnKeyDown(KeyEventArgs e) { } } }
+namespace DevExpress.XtraGrid.Views.Grid.Handler { public partial class GridHandler : Base.Handler.BaseViewHandler { public GridHandler(Grid.GridView v) : base(v) { } public new Grid.GridView View => (Grid.GridView)base.View; protected override void OnKeyDown(KeyEventArgs e) { } } }
 namespace DevExpress.XtraGrid.Views.Grid.Drawing { public partial class GridViewDrawArgs { public Grid.ViewInfo.GridViewInfo ViewInfo { get; set; } public GraphicsCache Cache { get; set; } } }
 namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
 {

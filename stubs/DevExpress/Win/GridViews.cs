@@ -283,7 +283,7 @@ namespace DevExpress.XtraGrid.Views.Base
     public partial class BaseView : Component, ISupportInitialize
     {
         public BaseView() { }
-        public GridControl GridControl { get; private set; }
+        public GridControl GridControl { get; set; }
         internal void SetGridControl(GridControl g) { GridControl = g; }
         public string Name { get; set; } = "";
         public string ViewCaption { get; set; } = "";

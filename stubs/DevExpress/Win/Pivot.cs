@@ -37,7 +37,7 @@ namespace DevExpress.XtraPivotGrid
         public Data.UnboundColumnType UnboundType { get; set; }
         public Type DataType { get; set; } = typeof(object);
         internal PivotGridControl Owner;
-        public int Index => Owner == null ? -1 : Owner.Fields.IndexOf(this);
+        public int Index { get => Owner == null ? -1 : Owner.Fields.IndexOf(this); set { if (Owner == null || value < 0) return; var f = Owner.Fields; f.Remove(this); f.Insert(Math.Min(value, f.Count), this); } }
     }
 
     public partial class PivotGridFieldCollection : System.Collections.ObjectModel.Collection<PivotGridField>

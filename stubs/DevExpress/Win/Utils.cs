@@ -167,10 +167,9 @@ namespace DevExpress.Utils
         public bool IsExist => Key != Keys.None;
         public override string ToString() => Key == Keys.None ? "" : new KeysConverter().ConvertToString(Key);
     }
-    public partial class ToolTipItemBase { }
+    public partial class ToolTipItemBase { public virtual string Text { get; set; } public virtual void Dispose() { } }
     public partial class ToolTipItem : ToolTipItemBase
     {
-        public string Text { get; set; }
         public Image Image { get; set; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public bool AllowHtmlText { get; set; }
@@ -180,9 +179,10 @@ namespace DevExpress.Utils
     public partial class ToolTipItemImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } }
     public partial class ToolTipTitleItem : ToolTipItem { }
     public partial class ToolTipSeparatorItem : ToolTipItemBase { }
-    public partial class ToolTipItemCollection : List<ToolTipItemBase> { }
+    public partial class ToolTipItemCollection : List<ToolTipItemBase> { public ToolTipItem Add(string text) { var i = new ToolTipItem { Text = text }; Add(i); return i; } }
     public partial class SuperToolTip
     {
+        public void Dispose() { foreach (var i in Items) i.Dispose(); Items.Clear(); }
         public ToolTipItemCollection Items { get; } = new ToolTipItemCollection();
         public bool AllowHtmlText { get; set; }
         public DefaultBoolean AllowHtmlTextProperty { get; set; }
@@ -456,7 +456,7 @@ namespace DevExpress.Utils.Menu
     }
     public partial class DXMenuItemCollection : List<DXMenuItem>
     {
-        public new DXMenuItem Add(DXMenuItem item) { base.Add(item); return item; }
+        public new int Add(DXMenuItem item) { base.Add(item); return Count - 1; }
         public void AddRange(DXMenuItem[] items) => base.AddRange(items);
         public new void Remove(DXMenuItem item) => base.Remove(item);
     }

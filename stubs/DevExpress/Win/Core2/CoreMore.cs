@@ -1,0 +1,194 @@
+// Stands in for DevExpress WinForms members the framework's grid panel and editors call (grid options, bars, menus, lists, tooltips).
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.Drawing;
+using System.Linq;
+using System.Windows.Forms;
+using DevExpress.Utils;
+
+namespace DevExpress.Data
+{
+    /// <summary>A server-mode list: finds the row of a key.</summary>
+    public interface IListServer : IList { int GetRowIndexByKey(object key); }
+}
+namespace DevExpress.Data.Filtering
+{
+    public partial class CriteriaOperator
+    {
+        static readonly Dictionary<string, ICustomFunctionOperator> customFunctions = new Dictionary<string, ICustomFunctionOperator>(StringComparer.OrdinalIgnoreCase);
+        /// <summary>Registers a function the criteria language may call by its name.</summary>
+        public static void RegisterCustomFunction(ICustomFunctionOperator function) { lock (customFunctions) customFunctions[function.Name] = function; }
+        public static bool UnregisterCustomFunction(ICustomFunctionOperator function) { lock (customFunctions) return customFunctions.Remove(function.Name); }
+        public static ICustomFunctionOperator GetCustomFunction(string name) { lock (customFunctions) return customFunctions.TryGetValue(name, out var f) ? f : null; }
+    }
+}
+namespace DevExpress.Utils.Win
+{
+    /// <summary>A control that owns a popup window.</summary>
+    public interface IPopupControl { Form PopupWindow { get; } }
+}
+namespace DevExpress.XtraEditors
+{
+    public partial class BaseControl
+    {
+        public bool IsDesignMode => DesignMode;
+        public bool FocusOnMouseDown { get; set; } = true;
+    }
+    public partial class BaseEdit
+    {
+        /// <summary>The binding manager of the editor's first binding (Nothing when unbound).</summary>
+        public BindingManagerBase BindingManager => DataBindings.Count > 0 ? DataBindings[0].BindingManagerBase : null;
+    }
+    public partial class XtraForm
+    {
+        public bool IsActive => Form.ActiveForm == this || (MdiParent != null && MdiParent.ActiveMdiChild == this);
+    }
+    public partial class BaseListBoxControl
+    {
+        public SuperToolTip SuperTip { get; set; }
+        public ToolTipController ToolTipController { get; set; }
+    }
+    public partial class ZoomTrackBarControl { public IStyleController StyleController { get; set; } }
+    public partial class FilterControlEventArgs { public bool ShowFilterEditor { get; set; } = true; }
+}
+namespace DevExpress.XtraEditors.Controls
+{
+    public partial class RadioGroupItemCollection { public int IndexOf(RadioGroupItem item) => List.IndexOf(item); }
+}
+namespace DevExpress.XtraEditors.Repository
+{
+    public partial class RepositoryItemPictureEdit { public int BestFitWidth { get; set; } }
+    public partial class RepositoryItemPopupBase { public int ActionButtonIndex { get; set; } }
+    public partial class RepositoryItemGridLookUpEdit
+    {
+        /// <summary>One visible column in the popup view per property of the rows.</summary>
+        public void PopulateViewColumns()
+        {
+            var rows = GetRows();
+            if (rows.Count == 0 || rows[0] == null) return;
+            View.Columns.Clear();
+            foreach (System.ComponentModel.PropertyDescriptor p in System.ComponentModel.TypeDescriptor.GetProperties(rows[0])) View.Columns.AddField(p.Name).Visible = true;
+        }
+    }
+    public partial class RepositoryItemMRUEdit
+    {
+        /// <summary>Stores the remembered entries in an XML file.</summary>
+        public void SaveItemsToXml(string path)
+        {
+            var doc = new System.Xml.Linq.XElement("Items", Items.Cast<object>().Select(i => new System.Xml.Linq.XElement("Item", Convert.ToString(i))));
+            doc.Save(path);
+        }
+        /// <summary>Reads the remembered entries back; a missing file leaves the list as it is.</summary>
+        public void LoadItemsFromXml(string path)
+        {
+            if (!System.IO.File.Exists(path)) return;
+            var doc = System.Xml.Linq.XElement.Load(path);
+            Items.Clear();
+            foreach (var e in doc.Elements("Item")) Items.Add(e.Value);
+        }
+    }
+}
+namespace DevExpress.XtraGrid
+{
+    public partial class StyleFormatCondition { public StyleFormatConditionCollection Collection { get; internal set; } }
+    public partial class StyleFormatConditionCollection { public int IndexOf(StyleFormatCondition c) => List.IndexOf(c); }
+    public partial class GridControlNavigator
+    {
+        public ToolTipIconType ToolTipIconType { get; set; }
+        public DefaultBoolean AllowHtmlTextInToolTip { get; set; }
+    }
+}
+namespace DevExpress.XtraGrid.Columns
+{
+    public enum ExcelFilterNumericValuesTabFilterType { Default, Range, List }
+    public partial class OptionsColumnFilter
+    {
+        public DefaultBoolean ImmediateUpdatePopupExcelFilter { get; set; }
+        public ExcelFilterNumericValuesTabFilterType PopupExcelFilterNumericValuesTabFilterType { get; set; }
+    }
+}
+namespace DevExpress.XtraGrid.Views.Base
+{
+    public enum FindPanelParserKind { Default, And, Or, Exact, Custom }
+    public partial class ColumnViewOptionsFind { public FindPanelParserKind ParserKind { get; set; } }
+    public partial class ColumnViewOptionsPrint
+    {
+        public bool AllowCancelPrintExport { get; set; } = true;
+        public bool EnableAppearanceOddRow { get; set; }
+        public bool ExpandAllGroups { get; set; } = true;
+        public bool ShowPrintExportProgress { get; set; } = true;
+    }
+}
+namespace DevExpress.XtraGrid.Views.Grid
+{
+    public enum RowVisibleState { Hidden, Visible, Partially }
+    public partial class GridOptionsSelection { public bool ShowCheckBoxSelectorInPrintExport { get; set; } }
+    public partial class GridView
+    {
+        public object Images { get; set; }
+        /// <summary>Whether the row is on screen in the grid.</summary>
+        public RowVisibleState IsRowVisible(int rowHandle)
+        {
+            var dgv = Dgv;
+            if (dgv == null || rowHandle < 0 || rowHandle >= dgv.RowCount) return RowVisibleState.Hidden;
+            int first = dgv.FirstDisplayedScrollingRowIndex, n = dgv.DisplayedRowCount(false);
+            if (rowHandle >= first && rowHandle < first + n) return RowVisibleState.Visible;
+            return rowHandle == first + n ? RowVisibleState.Partially : RowVisibleState.Hidden;
+        }
+    }
+}
+namespace DevExpress.XtraTreeList
+{
+    public partial class TreeListOptionsPrint { public bool PrintPreview { get; set; } }
+}
+namespace DevExpress.XtraBars
+{
+    public partial class BarCheckItem
+    {
+        public BarCheckItem(BarManager manager) : this() { manager?.Items.Add(this); }
+        public XtraEditors.Controls.BorderStyles Border { get; set; }
+        public bool CloseSubMenuOnClick { get; set; } = true;
+    }
+    public partial class BarSubItem
+    {
+        /// <summary>The links of the sub menu whose items are shown.</summary>
+        public List<BarItemLink> GetVisibleLinks() => ItemLinks.Cast<BarItemLink>().Where(l => l.Item != null && l.Item.Visibility != BarItemVisibility.Never).ToList();
+    }
+    public partial class Bar
+    {
+        public List<BarItemLink> VisibleLinks => ItemLinks.Cast<BarItemLink>().Where(l => l.Item != null && l.Item.Visibility != BarItemVisibility.Never).ToList();
+        public void Invalidate() { }
+    }
+    public partial class BarButtonItemLink
+    {
+        /// <summary>A point of the link in screen coordinates (the link's bounds are not known here: the point is taken as given).</summary>
+        public Point LinkPointToScreen(Point p) => p;
+    }
+    public partial class PopupMenu
+    {
+        /// <summary>Runs the click of the visible item at the index.</summary>
+        public void ExecuteMenuEvent(int index)
+        {
+            var links = ItemLinks.Cast<BarItemLink>().Where(l => l.Item != null && l.Item.Visibility != BarItemVisibility.Never).ToList();
+            if (index >= 0 && index < links.Count) links[index].Item.PerformClick();
+        }
+    }
+}
+namespace DevExpress.XtraBars.ViewInfo
+{
+    /// <summary>What the bar manager has selected (the pressed or hot link).</summary>
+    public partial class BarSelectionInfo
+    {
+        public BarItemLink PressedLink { get; set; }
+        /// <summary>Clicks the link as the user would: its item runs its click.</summary>
+        public void ClickLink(BarItemLink link, object args = null) { PressedLink = link; link?.Item?.PerformClick(link); }
+    }
+}
+namespace DevExpress.Utils.Menu
+{
+    public partial class DXPopupMenu
+    {
+        public void Show(object manager, Control control, Point pos) => ShowPopup(control, pos);
+    }
+}
