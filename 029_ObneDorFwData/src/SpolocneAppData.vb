@@ -227,6 +227,13 @@ Public Class SpolocneAppData
     ''' <remarks></remarks>
     Public Pravnik As Boolean
 
+    ''' <summary>Switches of other customers' installations that the windows read (off unless set).</summary>
+    Public Bukna As Boolean
+    Public Bachorik As Boolean
+    Public Avecan As Boolean
+    Public Mipek As Boolean
+    Public FarbyLux As Boolean
+
     ''' <summary>
     ''' True ak sa pripojujem na databázu Dalteren.
     ''' </summary>

@@ -17,6 +17,10 @@ Public Class EditDetailParametre
     Public PomocnyObjekt As Object
     Public PomocnyPColumn As String
     Public TypEditForm As Type
+    ''' <summary>The layout the edit form loads (the grid panel's TypLayout).</summary>
+    Public TypLayout As String
+    ''' <summary>The year the edited record belongs to.</summary>
+    Public Rok As String
     Public FormParam As FormParam
     Public Import As Boolean
     Public Export As Boolean

@@ -18,6 +18,8 @@ Public Class _frmEditDetail
     Public Property NoEscape As Boolean
     ''' <summary>Set by a PredEditFormShow handler: the form is closed without being shown.</summary>
     Public Property Nepokracuj As Boolean
+    ''' <summary>Set by a PredEditFormShow handler when the user may not even view the record: the form is not shown.</summary>
+    Public Property ZakazPrezeranie As Boolean
     ''' <summary>The number of the copy this form makes when several copies are made in a row.</summary>
     Public Property CisloKopie As Integer
     ''' <summary>Edit forms opened from this form's child grids.</summary>
@@ -183,6 +185,14 @@ Public Class _frmEditDetail
         RaiseEvent AfterSave()
         Return True
     End Function
+
+    ''' <summary>Saves as the given way asks; SaveAndClose also closes the form once stored.</summary>
+    Public Sub Save(ByVal TypSave As SavedType)
+        If Uloz(TypSave) AndAlso TypSave = SavedType.SaveAndClose Then
+            DialogResult = DialogResult.OK
+            If Not Modal Then Close()
+        End If
+    End Sub
 
     Private Sub BSimpleButtonUlozit_Click(sender As Object, e As EventArgs) Handles BSimpleButtonUlozit.Click
         If Uloz(SavedType.SaveAndClose) Then
