@@ -30,7 +30,8 @@ namespace DevExpress.XtraEditors
     public enum StatusBarMode { underGrid }
     public enum ErrorIconAlignment2 { }
     public enum FilterControlAllowAggregateEditing { No, Aggregate, AggregateWithCondition }
-    public enum FilterDateElement { None }
+    /// <summary>A date choice of a column's filter popup: its caption and the criteria it applies.</summary>
+    public partial class FilterDateElement { public FilterDateElement(string caption, string tooltip, Data.Filtering.CriteriaOperator criteria) { Caption = caption; Tooltip = tooltip; Criteria = criteria; } public string Caption { get; set; } public string Tooltip { get; set; } public Data.Filtering.CriteriaOperator Criteria { get; set; } public bool Checked { get; set; } }
     public enum PopupAnimation2 { }
     public enum ButtonStyle2 { }
 

@@ -526,7 +526,7 @@ namespace DevExpress.XtraGrid.Views.Grid.Drawing { public partial class GridView
 namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
 {
     public partial class GridViewInfo : GridViewInfoOld_ { public GridViewInfo(Grid.GridView v) : base(v) { } }
-    public enum GridHitTest { None, Column, ColumnEdge, ColumnFilterButton, ColumnPanel, ColumnButton, Row, RowCell, RowIndicator, RowPreview, RowDetail, RowEdge, Footer, GroupPanel, GroupPanelColumn, EmptyRow, FilterPanel, IndicatorHeaderPanel, VScrollBar, HScrollBar, Band, BandPanel, RowGroupButton, CustomizationForm, FixedLeftDiv, FixedRightDiv, MasterTabPageHeader, RowFooter, ViewCaption, CellButton }
+    public enum GridHitTest { None, Column, ColumnEdge, ColumnFilterButton, ColumnPanel, ColumnButton, Row, RowCell, RowIndicator, RowPreview, RowDetail, RowEdge, Footer, GroupPanel, GroupPanelColumn, EmptyRow, FilterPanel, IndicatorHeaderPanel, VScrollBar, HScrollBar, Band, BandPanel, RowGroupButton, CustomizationForm, FixedLeftDiv, FixedRightDiv, MasterTabPageHeader, RowFooter, ViewCaption, CellButton, FilterPanelText, FilterPanelCloseButton }
     public partial class GridHitInfo
     {
         public Grid.GridView View { get; set; }

@@ -192,3 +192,50 @@ namespace DevExpress.Utils.Menu
         public void Show(object manager, Control control, Point pos) => ShowPopup(control, pos);
     }
 }
+namespace DevExpress.XtraGrid.Columns
+{
+    public partial class GridColumnSortInfoCollection { public void ClearSorting() { foreach (var i in ToArray()) if (i.Column != null) i.Column.SortOrder = Data.ColumnSortOrder.None; Clear(); } }
+}
+namespace DevExpress.XtraGrid.Views.Grid
+{
+    public partial class GridRowInfoCollection { public DevExpress.XtraGrid.Views.Grid.ViewInfo.GridRowInfo GetInfoByHandle(int rowHandle) => this.FirstOrDefault(r => r.RowHandle == rowHandle); }
+}
+namespace DevExpress.XtraBars
+{
+    public partial class BarItem { public XtraEditors.Controls.BorderStyles Border { get; set; } }
+    public partial class Bar { public int Offset { get; set; } }
+    public partial class LinkPersistInfo
+    {
+        public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string caption, bool beginGroup, bool mostRecentlyUsed, bool visible, int width)
+            : this(userDefine, item, caption, beginGroup, mostRecentlyUsed, visible, width, null, BarItemPaintStyle.Standard) { }
+    }
+}
+namespace DevExpress.XtraBars.Navigation
+{
+    public partial class AccordionControl
+    {
+        public ExpandElementMode ExpandElementMode { get; set; }
+        public List<AccordionControlElement> Elements { get; } = new List<AccordionControlElement>();
+    }
+    public partial class AccordionControlElement { public string Text { get; set; } public bool Expanded { get; set; } }
+}
+namespace DevExpress.Utils.Filtering
+{
+    public partial class FilteringUIContext { public Control Control { get; set; } }
+}
+namespace DevExpress.XtraEditors.Repository
+{
+    public partial class RepositoryItemColorEdit { public HorzAlignment ColorAlignment { get; set; } }
+}
+namespace DevExpress.Xpo.Metadata
+{
+    public abstract partial class XPMemberInfo
+    {
+        /// <summary>A collection property not backed by an association.</summary>
+        public bool IsNonAssociationList => IsCollection && !HasAttribute(typeof(AssociationAttribute));
+    }
+}
+namespace DevExpress.Xpo.Helpers
+{
+    public partial class XpoServerModeCore { public void Refresh() => Reload(); }
+}
