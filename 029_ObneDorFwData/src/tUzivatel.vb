@@ -91,6 +91,9 @@ End Class
 <NazovTabulky("Užívateľ", "Užívatelia")>
 Public Class tUzivatelBase
     Inherits XPObjectObneDor   'tenat nie je kvoli poziadavke na SystemScope
+    ' Field names for criteria texts.
+    Public Const FN_JeSkupina As String = "JeSkupina"
+    Public Const FN_LoginMeno As String = "LoginMeno"
 
     Protected Const STR_OsobneUdaje As String = "Osobné údaje"
     Protected Const STR_OrganizacnaStruktura As String = "Organizačná štruktúra"

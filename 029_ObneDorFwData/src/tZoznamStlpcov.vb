@@ -7,6 +7,10 @@ Imports DevExpress.XtraEditors, DevExpress.Xpo, DevExpress.Xpo.Metadata, System.
 <KeyPropertyForImport("Oid")>
 Public Class tZoznamStlpcov
     Inherits XPObjectObneDor
+    ' Field names for criteria texts.
+    Public Const FN_Tabulka As String = "Tabulka"
+    Public Const FN_StlpcePostFix As String = "StlpcePostFix"
+    Public Const FN_Prednastaveny As String = "Prednastaveny"
     ' Property
     Private _datumKonverzie As Date
     Private _tabulka As String
