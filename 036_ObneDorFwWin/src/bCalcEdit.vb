@@ -98,7 +98,7 @@ Public Class bCalcEdit : Inherits DevExpress.XtraEditors.CalcEdit : Implements I
     ''' ZobrazovatNulyZaDesCiarkou is set before InitNewProperties so that the focused back
     ''' colour is skipped when it is True.
     ''' </summary>
-    Public Sub New(Optional ByVal in_ZobrazovatNulyZaDesCiarkou As Boolean = False)
+    Public Sub New(ByVal in_ZobrazovatNulyZaDesCiarkou As Boolean)
         MyBase.New
         Me.ZobrazovatNulyZaDesCiarkou = in_ZobrazovatNulyZaDesCiarkou
         InitNewProperties()
