@@ -68,12 +68,18 @@ namespace DevExpress.DashboardWin
             get => dashboard;
             set
             {
-                if (dashboard != null) { dashboard.Items.CollectionChanged -= ItemsChanged; dashboard.DataSources.CollectionChanged -= SourcesChanged; }
+                if (dashboard != null) { dashboard.Items.CollectionChanged -= ItemsChanged; dashboard.DataSources.CollectionChanged -= SourcesChanged; dashboard.LayoutLoaded -= LayoutLoaded; }
                 dashboard = value;
-                if (dashboard != null) { dashboard.Items.CollectionChanged += ItemsChanged; dashboard.DataSources.CollectionChanged += SourcesChanged; }
-                ReloadData();
-                DashboardLoaded?.Invoke(this, new DashboardLoadedEventArgs(dashboard));
+                if (dashboard != null) { dashboard.Items.CollectionChanged += ItemsChanged; dashboard.DataSources.CollectionChanged += SourcesChanged; dashboard.LayoutLoaded += LayoutLoaded; }
+                OnLayoutLoaded();
             }
+        }
+        void LayoutLoaded(object sender, EventArgs e) => OnLayoutLoaded();
+        /// <summary>A dashboard was set or a layout read into it: its data is loaded and shown.</summary>
+        protected virtual void OnLayoutLoaded()
+        {
+            ReloadData();
+            DashboardLoaded?.Invoke(this, new DashboardLoadedEventArgs(dashboard));
         }
         protected virtual void ItemsChanged(object sender, NotifyingCollectionChangedEventArgs<DashboardItem> e) { ShowItems(false); }
         void SourcesChanged(object sender, NotifyingCollectionChangedEventArgs<IDashboardDataSource> e) { ReloadData(); }
@@ -154,6 +160,7 @@ namespace DevExpress.DashboardWin
         public DashboardActionOnClose ActionOnClose { get; set; }
         public event EventHandler<DashboardSavingEventArgs> DashboardSaving;
         protected override void ItemsChanged(object sender, NotifyingCollectionChangedEventArgs<DashboardItem> e) { IsDashboardModified = true; base.ItemsChanged(sender, e); }
+        protected override void OnLayoutLoaded() { base.OnLayoutLoaded(); IsDashboardModified = false; }
 
         /// <summary>Adds an item of the given kind over the first data source, showing all its fields.</summary>
         public DashboardItem InsertItem(DashboardItem item)

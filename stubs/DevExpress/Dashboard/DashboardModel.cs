@@ -298,6 +298,9 @@ namespace DevExpress.DashboardCommon
                     i.ReadContent(x);
                     Items.Add(i);
                 }
+            LayoutLoaded?.Invoke(this, EventArgs.Empty);
         }
+        /// <summary>Raised when a layout has been read into this dashboard.</summary>
+        public event EventHandler LayoutLoaded;
     }
 }
