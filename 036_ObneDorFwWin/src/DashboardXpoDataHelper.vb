@@ -103,7 +103,7 @@ Public Class DashboardXpoDataHelper
 
     Public Sub AddCollection(ByVal pNazov As String, ByVal pXpc As ObneDor.Fw.Data.XPCollectionSun, ByVal typDS As Integer)
         If pXpc Is Nothing Then Return
-        If pNazov Is Nothing Then ObneDor.Fw.Data.AplikaciaData.NazovTabulkyXPClassInfo(ObneDor.Fw.Data.eTypSlova.Mnozne_cislo, pXpc.ObjectClassInfo, pNazov)
+        If pNazov Is Nothing Then ObneDor.Fw.Data.AplikaciaData.NazovTabulkyXPClassInfo(ObneDor.Fw.Data.eTypSlova.Množné, pXpc.ObjectClassInfo, pNazov)
         ' An empty name, or one still missing after the class-info lookup, falls back to the class
         ' type name.
         If String.IsNullOrEmpty(pNazov) Then pNazov = pXpc.ObjectClassInfo.ClassType.Name.ToString()
@@ -117,7 +117,7 @@ Public Class DashboardXpoDataHelper
     End Sub
     Public Sub AddCollection(ByVal pNazov As String, ByVal pXpc As ObneDor.Fw.Data.XPServerCollectionSourceSun, ByVal typDS As Integer)
         If pXpc Is Nothing Then Return
-        If pNazov Is Nothing Then ObneDor.Fw.Data.AplikaciaData.NazovTabulkyXPClassInfo(ObneDor.Fw.Data.eTypSlova.Mnozne_cislo, pXpc.ObjectClassInfo, pNazov)
+        If pNazov Is Nothing Then ObneDor.Fw.Data.AplikaciaData.NazovTabulkyXPClassInfo(ObneDor.Fw.Data.eTypSlova.Množné, pXpc.ObjectClassInfo, pNazov)
         If String.IsNullOrEmpty(pNazov) Then pNazov = pXpc.ObjectClassInfo.ClassType.Name.ToString()
         PorCislo += 1
         Dim MyDataSource As New DashboardSunDataSource()

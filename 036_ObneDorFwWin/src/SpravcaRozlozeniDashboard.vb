@@ -127,7 +127,7 @@ Public Class SpravcaRozlozeniDashboard
         For i As Integer = 0 To PanelDash.oDashboardSQLDataHelper.ZoznamDataSource.Count - 1
             ' Items are taken by position in the dictionary's enumeration order, and each
             ' ElementAt call walks the dictionary from the start.
-            Dim DSuJson As KeyValuePair(Of String, DashboardSQLDataSource) = Linq.Enumerable.ElementAt(PanelDash.oDashboardSQLDataHelper.ZoznamDataSource, i)
+            Dim DSuJson As KeyValuePair(Of String, DashboardSQLDataSource) = Enumerable.ElementAt(PanelDash.oDashboardSQLDataHelper.ZoznamDataSource, i)
 
             ' Compare each node element with a sequence
             For Each Name1Element As XmlNode In DsXMLNodes

@@ -174,16 +174,53 @@ Partial Class uPanelDashBoardDesigner
     Friend WithEvents ToggleTableCellsTopRightAlignmentItem1 As DevExpress.XtraRichEdit.UI.ToggleTableCellsTopRightAlignmentItem
     Friend WithEvents ToggleTableFixedColumnWidthItem1 As DevExpress.XtraRichEdit.UI.ToggleTableFixedColumnWidthItem
     Friend WithEvents ToggleTextCaseItem1 As DevExpress.XtraRichEdit.UI.ToggleTextCaseItem
+    Friend WithEvents BoundImageToolsRibbonPageCategory1 As DevExpress.DashboardWin.Bars.BoundImageToolsRibbonPageCategory
+    Friend WithEvents ClipboardRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.ClipboardRibbonPageGroup
+    Friend WithEvents CommonItemDesignRibbonPageGroup17 As DevExpress.DashboardWin.Bars.CommonItemDesignRibbonPageGroup
+    Friend WithEvents CommonRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.CommonRibbonPageGroup
+    Friend WithEvents DashboardItemDesignRibbonPage17 As DevExpress.DashboardWin.Bars.DashboardItemDesignRibbonPage
+    Friend WithEvents DataRibbonPage15 As DevExpress.DashboardWin.Bars.DataRibbonPage
+    Friend WithEvents EditingRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.EditingRibbonPageGroup
+    Friend WithEvents FileRibbonPage1 As DevExpress.XtraRichEdit.UI.FileRibbonPage
+    Friend WithEvents FilteringRibbonPageGroup14 As DevExpress.DashboardWin.Bars.FilteringRibbonPageGroup
+    Friend WithEvents FontRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.FontRibbonPageGroup
+    Friend WithEvents HomeRibbonPage2 As DevExpress.XtraRichEdit.UI.HomeRibbonPage
+    Friend WithEvents IllustrationsRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.IllustrationsRibbonPageGroup
+    Friend WithEvents ImageAlignmentRibbonPageGroup2 As DevExpress.DashboardWin.Bars.ImageAlignmentRibbonPageGroup
+    Friend WithEvents ImageSizeModeRibbonPageGroup2 As DevExpress.DashboardWin.Bars.ImageSizeModeRibbonPageGroup
+    Friend WithEvents InsertRibbonPage1 As DevExpress.XtraRichEdit.UI.InsertRibbonPage
+    Friend WithEvents InteractivitySettingsRibbonPageGroup14 As DevExpress.DashboardWin.Bars.InteractivitySettingsRibbonPageGroup
+    Friend WithEvents LinksRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.LinksRibbonPageGroup
+    Friend WithEvents PageBackgroundRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.PageBackgroundRibbonPageGroup
+    Friend WithEvents PageLayoutRibbonPage1 As DevExpress.XtraRichEdit.UI.PageLayoutRibbonPage
+    Friend WithEvents ParagraphRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.ParagraphRibbonPageGroup
+    Friend WithEvents SymbolsRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.SymbolsRibbonPageGroup
+    Friend WithEvents TableAlignmentRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.TableAlignmentRibbonPageGroup
+    Friend WithEvents TableCellSizeRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.TableCellSizeRibbonPageGroup
+    Friend WithEvents TableDesignRibbonPage1 As DevExpress.XtraRichEdit.UI.TableDesignRibbonPage
+    Friend WithEvents TableDrawBordersRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.TableDrawBordersRibbonPageGroup
+    Friend WithEvents TableLayoutRibbonPage1 As DevExpress.XtraRichEdit.UI.TableLayoutRibbonPage
+    Friend WithEvents TableMergeRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.TableMergeRibbonPageGroup
+    Friend WithEvents TableRowsAndColumnsRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.TableRowsAndColumnsRibbonPageGroup
+    Friend WithEvents TableStyleOptionsRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.TableStyleOptionsRibbonPageGroup
+    Friend WithEvents TableStylesRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.TableStylesRibbonPageGroup
+    Friend WithEvents TableTableRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.TableTableRibbonPageGroup
+    Friend WithEvents TablesRibbonPageGroup1 As DevExpress.XtraRichEdit.UI.TablesRibbonPageGroup
+    Friend WithEvents TextBoxEditorRibbonPageCategory1 As DevExpress.DashboardWin.Bars.TextBoxEditorRibbonPageCategory
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponentPart2()
         Me.AddCalculatedFieldBarItem1 = New DevExpress.DashboardWin.Bars.AddCalculatedFieldBarItem()
+        Me.BoundImageToolsRibbonPageCategory1 = New DevExpress.DashboardWin.Bars.BoundImageToolsRibbonPageCategory()
+        Me.ClipboardRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.ClipboardRibbonPageGroup()
         Me.ColoringOptionsRibbonPageGroup3 = New DevExpress.DashboardWin.Bars.ColoringOptionsRibbonPageGroup()
         Me.ColoringOptionsRibbonPageGroup6 = New DevExpress.DashboardWin.Bars.ColoringOptionsRibbonPageGroup()
         Me.CommonItemDesignRibbonPageGroup14 = New DevExpress.DashboardWin.Bars.CommonItemDesignRibbonPageGroup()
         Me.CommonItemDesignRibbonPageGroup15 = New DevExpress.DashboardWin.Bars.CommonItemDesignRibbonPageGroup()
         Me.CommonItemDesignRibbonPageGroup16 = New DevExpress.DashboardWin.Bars.CommonItemDesignRibbonPageGroup()
+        Me.CommonItemDesignRibbonPageGroup17 = New DevExpress.DashboardWin.Bars.CommonItemDesignRibbonPageGroup()
         Me.CommonItemDesignRibbonPageGroup18 = New DevExpress.DashboardWin.Bars.CommonItemDesignRibbonPageGroup()
+        Me.CommonRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.CommonRibbonPageGroup()
         Me.ConvertDashboardItemTypeBarItem1 = New DevExpress.DashboardWin.Bars.ConvertDashboardItemTypeBarItem()
         Me.ConvertGeoPointMapBaseBarItem2 = New DevExpress.DashboardWin.Bars.ConvertGeoPointMapBaseBarItem()
         Me.ConvertGeoPointMapBaseBarItem3 = New DevExpress.DashboardWin.Bars.ConvertGeoPointMapBaseBarItem()
@@ -306,26 +343,32 @@ Partial Class uPanelDashBoardDesigner
         Me.DashboardItemDesignRibbonPage14 = New DevExpress.DashboardWin.Bars.DashboardItemDesignRibbonPage()
         Me.DashboardItemDesignRibbonPage15 = New DevExpress.DashboardWin.Bars.DashboardItemDesignRibbonPage()
         Me.DashboardItemDesignRibbonPage16 = New DevExpress.DashboardWin.Bars.DashboardItemDesignRibbonPage()
+        Me.DashboardItemDesignRibbonPage17 = New DevExpress.DashboardWin.Bars.DashboardItemDesignRibbonPage()
         Me.DashboardItemDesignRibbonPage18 = New DevExpress.DashboardWin.Bars.DashboardItemDesignRibbonPage()
         Me.DashboardParametersBarItem1 = New DevExpress.DashboardWin.Bars.DashboardParametersBarItem()
         Me.DashboardPopupMenu1 = New DevExpress.DashboardWin.DashboardPopupMenu()
         Me.DataRibbonPage12 = New DevExpress.DashboardWin.Bars.DataRibbonPage()
         Me.DataRibbonPage13 = New DevExpress.DashboardWin.Bars.DataRibbonPage()
         Me.DataRibbonPage14 = New DevExpress.DashboardWin.Bars.DataRibbonPage()
+        Me.DataRibbonPage15 = New DevExpress.DashboardWin.Bars.DataRibbonPage()
         Me.DataRibbonPage17 = New DevExpress.DashboardWin.Bars.DataRibbonPage()
         Me.DataSourceFilteringRibbonPageGroup1 = New DevExpress.DashboardWin.Bars.DataSourceFilteringRibbonPageGroup()
         Me.DataSourceRibbonPage1 = New DevExpress.DashboardWin.Bars.DataSourceRibbonPage()
         Me.DataSourceRibbonPageGroup1 = New DevExpress.DashboardWin.Bars.DataSourceRibbonPageGroup()
+        Me.EditingRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.EditingRibbonPageGroup()
         Me.ExtractSourceRibbonPageGroup1 = New DevExpress.DashboardWin.Bars.ExtractSourceRibbonPageGroup()
+        Me.FileRibbonPage1 = New DevExpress.XtraRichEdit.UI.FileRibbonPage()
         Me.FileRibbonPageGroup1 = New DevExpress.DashboardWin.Bars.FileRibbonPageGroup()
         Me.FilterElementItemOptionsRibbonPageGroup1 = New DevExpress.DashboardWin.Bars.FilterElementItemOptionsRibbonPageGroup()
         Me.FilterElementTypeRibbonPageGroup1 = New DevExpress.DashboardWin.Bars.FilterElementTypeRibbonPageGroup()
         Me.FilteringRibbonPageGroup12 = New DevExpress.DashboardWin.Bars.FilteringRibbonPageGroup()
         Me.FilteringRibbonPageGroup13 = New DevExpress.DashboardWin.Bars.FilteringRibbonPageGroup()
+        Me.FilteringRibbonPageGroup14 = New DevExpress.DashboardWin.Bars.FilteringRibbonPageGroup()
         Me.FilteringRibbonPageGroup16 = New DevExpress.DashboardWin.Bars.FilteringRibbonPageGroup()
         Me.FloatingPictureToolsArrangePageGroup1 = New DevExpress.XtraRichEdit.UI.FloatingPictureToolsArrangePageGroup()
         Me.FloatingPictureToolsFormatPage1 = New DevExpress.XtraRichEdit.UI.FloatingPictureToolsFormatPage()
         Me.FloatingPictureToolsShapeStylesPageGroup1 = New DevExpress.XtraRichEdit.UI.FloatingPictureToolsShapeStylesPageGroup()
+        Me.FontRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.FontRibbonPageGroup()
         Me.GalleryChartLegendPositionItem1 = New DevExpress.DashboardWin.Bars.GalleryChartLegendPositionItem()
         Me.GalleryChartSeriesTypeItem1 = New DevExpress.DashboardWin.Bars.GalleryChartSeriesTypeItem()
         Me.GalleryMapLegendPositionItem1 = New DevExpress.DashboardWin.Bars.GalleryMapLegendPositionItem()
@@ -336,15 +379,25 @@ Partial Class uPanelDashBoardDesigner
         Me.GroupToolsRibbonPageCategory1 = New DevExpress.DashboardWin.Bars.GroupToolsRibbonPageCategory()
         Me.HistoryRibbonPageGroup1 = New DevExpress.DashboardWin.Bars.HistoryRibbonPageGroup()
         Me.HomeRibbonPage1 = New DevExpress.DashboardWin.Bars.HomeRibbonPage()
+        Me.HomeRibbonPage2 = New DevExpress.XtraRichEdit.UI.HomeRibbonPage()
+        Me.IllustrationsRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.IllustrationsRibbonPageGroup()
+        Me.ImageAlignmentRibbonPageGroup2 = New DevExpress.DashboardWin.Bars.ImageAlignmentRibbonPageGroup()
+        Me.ImageSizeModeRibbonPageGroup2 = New DevExpress.DashboardWin.Bars.ImageSizeModeRibbonPageGroup()
+        Me.InsertRibbonPage1 = New DevExpress.XtraRichEdit.UI.InsertRibbonPage()
         Me.InsertRibbonPageGroup1 = New DevExpress.DashboardWin.Bars.InsertRibbonPageGroup()
         Me.InsertTreemapBarItem1 = New DevExpress.DashboardWin.Bars.InsertTreemapBarItem()
         Me.InteractivitySettingsRibbonPageGroup12 = New DevExpress.DashboardWin.Bars.InteractivitySettingsRibbonPageGroup()
         Me.InteractivitySettingsRibbonPageGroup13 = New DevExpress.DashboardWin.Bars.InteractivitySettingsRibbonPageGroup()
+        Me.InteractivitySettingsRibbonPageGroup14 = New DevExpress.DashboardWin.Bars.InteractivitySettingsRibbonPageGroup()
         Me.InteractivitySettingsRibbonPageGroup16 = New DevExpress.DashboardWin.Bars.InteractivitySettingsRibbonPageGroup()
         Me.ItemOperationRibbonPageGroup1 = New DevExpress.DashboardWin.Bars.ItemOperationRibbonPageGroup()
+        Me.LinksRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.LinksRibbonPageGroup()
         Me.MasterFilterRibbonPageGroup10 = New DevExpress.DashboardWin.Bars.MasterFilterRibbonPageGroup()
         Me.MasterFilterRibbonPageGroup11 = New DevExpress.DashboardWin.Bars.MasterFilterRibbonPageGroup()
         Me.MasterFilterRibbonPageGroup12 = New DevExpress.DashboardWin.Bars.MasterFilterRibbonPageGroup()
+        Me.PageBackgroundRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.PageBackgroundRibbonPageGroup()
+        Me.PageLayoutRibbonPage1 = New DevExpress.XtraRichEdit.UI.PageLayoutRibbonPage()
+        Me.ParagraphRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.ParagraphRibbonPageGroup()
         Me.QuickAccessHistoryRibbonPageGroup1 = New DevExpress.DashboardWin.Bars.QuickAccessHistoryRibbonPageGroup()
         Me.ScatterChartLayoutPageGroup1 = New DevExpress.DashboardWin.Bars.ScatterChartLayoutPageGroup()
         Me.ScatterChartLegendPositionPageGroup1 = New DevExpress.DashboardWin.Bars.ScatterChartLegendPositionPageGroup()
@@ -352,7 +405,20 @@ Partial Class uPanelDashBoardDesigner
         Me.ScatterChartToolsRibbonPageCategory1 = New DevExpress.DashboardWin.Bars.ScatterChartToolsRibbonPageCategory()
         Me.SkinsRibbonPageGroup1 = New DevExpress.DashboardWin.Bars.SkinsRibbonPageGroup()
         Me.SqlDataSourceQueryRibbonPageGroup1 = New DevExpress.DashboardWin.Bars.SqlDataSourceQueryRibbonPageGroup()
+        Me.SymbolsRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.SymbolsRibbonPageGroup()
+        Me.TableAlignmentRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.TableAlignmentRibbonPageGroup()
+        Me.TableCellSizeRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.TableCellSizeRibbonPageGroup()
+        Me.TableDesignRibbonPage1 = New DevExpress.XtraRichEdit.UI.TableDesignRibbonPage()
+        Me.TableDrawBordersRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.TableDrawBordersRibbonPageGroup()
+        Me.TableLayoutRibbonPage1 = New DevExpress.XtraRichEdit.UI.TableLayoutRibbonPage()
+        Me.TableMergeRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.TableMergeRibbonPageGroup()
+        Me.TableRowsAndColumnsRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.TableRowsAndColumnsRibbonPageGroup()
+        Me.TableStyleOptionsRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.TableStyleOptionsRibbonPageGroup()
+        Me.TableStylesRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.TableStylesRibbonPageGroup()
+        Me.TableTableRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.TableTableRibbonPageGroup()
+        Me.TablesRibbonPageGroup1 = New DevExpress.XtraRichEdit.UI.TablesRibbonPageGroup()
         Me.TextBoxEditorBarController1 = New DevExpress.DashboardWin.Bars.TextBoxEditorBarController()
+        Me.TextBoxEditorRibbonPageCategory1 = New DevExpress.DashboardWin.Bars.TextBoxEditorRibbonPageCategory()
         Me.TreeViewLayoutRibbonPageGroup1 = New DevExpress.DashboardWin.Bars.TreeViewLayoutRibbonPageGroup()
         Me.TreemapBottomLeftToTopRightLayoutDirectionBarItem1 = New DevExpress.DashboardWin.Bars.TreemapBottomLeftToTopRightLayoutDirectionBarItem()
         Me.TreemapBottomRightToTopLeftLayoutDirectionBarItem1 = New DevExpress.DashboardWin.Bars.TreemapBottomRightToTopLeftLayoutDirectionBarItem()
@@ -495,7 +561,7 @@ Partial Class uPanelDashBoardDesigner
         Me.DashboardBarController1.BarItems.Add(Me.SetCurrencyCultureBarItem1)
         Me.DashboardBarController1.BarItems.Add(Me.ShowItemCaptionBarItem1)
         Me.DashboardBarController1.BarItems.Add(Me.UndoBarItem1)
-        Me.RibbonControl1.PageCategories.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPageCategory() {Me.BubbleMapToolsRibbonPageCategory1, Me.CardsToolsRibbonPageCategory1, Me.ChartToolsRibbonPageCategory1, Me.ChoroplethMapToolsRibbonPageCategory1, Me.FilterElementToolsRibbonPageCategory1, Me.GaugesToolsRibbonPageCategory1, Me.GeoPointMapToolsRibbonPageCategory1, Me.GridToolsRibbonPageCategory1, Me.GroupToolsRibbonPageCategory1, Me.ImageToolsRibbonPageCategory1, Me.PieMapToolsRibbonPageCategory1, Me.PiesToolsRibbonPageCategory1, Me.PivotToolsRibbonPageCategory1, Me.RangeFilterToolsRibbonPageCategory1, Me.ScatterChartToolsRibbonPageCategory1, Me.TextBoxToolsRibbonPageCategory1, Me.TreemapToolsRibbonPageCategory1})
+        Me.RibbonControl1.PageCategories.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPageCategory() {Me.BoundImageToolsRibbonPageCategory1, Me.BubbleMapToolsRibbonPageCategory1, Me.CardsToolsRibbonPageCategory1, Me.ChartToolsRibbonPageCategory1, Me.ChoroplethMapToolsRibbonPageCategory1, Me.FilterElementToolsRibbonPageCategory1, Me.GaugesToolsRibbonPageCategory1, Me.GeoPointMapToolsRibbonPageCategory1, Me.GridToolsRibbonPageCategory1, Me.GroupToolsRibbonPageCategory1, Me.ImageToolsRibbonPageCategory1, Me.PieMapToolsRibbonPageCategory1, Me.PiesToolsRibbonPageCategory1, Me.PivotToolsRibbonPageCategory1, Me.RangeFilterToolsRibbonPageCategory1, Me.ScatterChartToolsRibbonPageCategory1, Me.TextBoxEditorRibbonPageCategory1, Me.TextBoxToolsRibbonPageCategory1, Me.TreemapToolsRibbonPageCategory1})
         Me.RibbonControl1.Pages.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPage() {Me.DashboardItemDesignRibbonPage18, Me.DataRibbonPage17, Me.DataSourceRibbonPage1, Me.HomeRibbonPage1, Me.ViewRibbonPage1})
         Me.RibbonControl1.Name = "RibbonControl1"
         Me.RibbonControl1.Dock = System.Windows.Forms.DockStyle.Top

@@ -4,9 +4,10 @@ namespace DevExpress.DashboardWin.Bars
     using DevExpress;
     public partial class AddCalculatedFieldBarItem : XtraBars.BarButtonItem { }
     public partial class AddQueryBarItem : XtraBars.BarButtonItem { }
+    public partial class BoundImageToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class BubbleMapToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class CardsToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class ChangeWeightedLegendTypeBarItem : XtraBars.BarButtonItem { }
+    public partial class ChangeWeightedLegendTypeBarItem : XtraBars.BarSubItem { }
     public partial class ChartAreaSeriesGalleryGroup : XtraBars.Ribbon.GalleryItemGroup { }
     public partial class ChartAreaSeriesGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class ChartBarSeriesGalleryGroup : XtraBars.Ribbon.GalleryItemGroup { }
@@ -82,18 +83,18 @@ namespace DevExpress.DashboardWin.Bars
     public partial class CommonItemDesignRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class ContentArrangeInColumnsBarItem : XtraBars.BarButtonItem { }
     public partial class ContentArrangeInRowsBarItem : XtraBars.BarButtonItem { }
-    public partial class ContentArrangementCountBarItem : XtraBars.BarButtonItem { }
+    public partial class ContentArrangementCountBarItem : XtraBars.BarEditItem { }
     public partial class ContentArrangementRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class ContentAutoArrangeBarItem : XtraBars.BarButtonItem { }
     public partial class ConvertDashboardItemTypeBarItem : XtraBars.BarSubItem { }
-    public partial class ConvertGeoPointMapBaseBarItem : XtraBars.BarButtonItem { }
+    public partial class ConvertGeoPointMapBaseBarItem : XtraBars.BarLinkContainerItem { }
     public partial class ConvertToBoundImageBarItem : XtraBars.BarButtonItem { }
     public partial class ConvertToBubbleMapBarItem : XtraBars.BarButtonItem { }
     public partial class ConvertToCardBarItem : XtraBars.BarButtonItem { }
     public partial class ConvertToChartBarItem : XtraBars.BarButtonItem { }
     public partial class ConvertToChoroplethMapBarItem : XtraBars.BarButtonItem { }
     public partial class ConvertToComboBoxBarItem : XtraBars.BarButtonItem { }
-    public partial class ConvertToFilterElementsBaseBarItem : XtraBars.BarButtonItem { }
+    public partial class ConvertToFilterElementsBaseBarItem : XtraBars.BarLinkContainerItem { }
     public partial class ConvertToGaugeBarItem : XtraBars.BarButtonItem { }
     public partial class ConvertToGeoPointMapBarItem : XtraBars.BarButtonItem { }
     public partial class ConvertToGridBarItem : XtraBars.BarButtonItem { }
@@ -241,7 +242,7 @@ namespace DevExpress.DashboardWin.Bars
     public partial class MapAfricaBarItem : XtraBars.BarButtonItem { }
     public partial class MapAsiaBarItem : XtraBars.BarButtonItem { }
     public partial class MapCanadaBarItem : XtraBars.BarButtonItem { }
-    public partial class MapDefaultShapefileBarItem : XtraBars.BarButtonItem { }
+    public partial class MapDefaultShapefileBarItem : XtraBars.BarSubItem { }
     public partial class MapEuropeBarItem : XtraBars.BarButtonItem { }
     public partial class MapFullExtentBarItem : XtraBars.BarButtonItem { }
     public partial class MapHorizontalLegendGalleryGroup : XtraBars.Ribbon.GalleryItemGroup { }
@@ -286,7 +287,7 @@ namespace DevExpress.DashboardWin.Bars
     public partial class PieLabelsDataLabelsArgumentAndPercentBarItem : XtraBars.BarButtonItem { }
     public partial class PieLabelsDataLabelsArgumentAndValueBarItem : XtraBars.BarButtonItem { }
     public partial class PieLabelsDataLabelsArgumentValueAndPercentBarItem : XtraBars.BarButtonItem { }
-    public partial class PieLabelsDataLabelsBarItem : XtraBars.BarButtonItem { }
+    public partial class PieLabelsDataLabelsBarItem : XtraBars.BarSubItem { }
     public partial class PieLabelsDataLabelsNoneBarItem : XtraBars.BarButtonItem { }
     public partial class PieLabelsDataLabelsPercentBarItem : XtraBars.BarButtonItem { }
     public partial class PieLabelsDataLabelsValueAndPercentBarItem : XtraBars.BarButtonItem { }
@@ -310,18 +311,18 @@ namespace DevExpress.DashboardWin.Bars
     public partial class PieTargetDimensionsArgumentsBarItem : XtraBars.BarButtonItem { }
     public partial class PieTargetDimensionsPointsBarItem : XtraBars.BarButtonItem { }
     public partial class PieTargetDimensionsSeriesBarItem : XtraBars.BarButtonItem { }
-    public partial class PieTooltipsBarItem : XtraBars.BarButtonItem { }
+    public partial class PieTooltipsBarItem : XtraBars.BarSubItem { }
     public partial class PiesToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class PivotAutoExpandColumnBarItem : XtraBars.BarButtonItem { }
     public partial class PivotAutoExpandRowBarItem : XtraBars.BarButtonItem { }
-    public partial class PivotInitialStateBarItem : XtraBars.BarButtonItem { }
+    public partial class PivotInitialStateBarItem : XtraBars.BarSubItem { }
     public partial class PivotLayoutRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class PivotShowColumnGrandTotalsBarItem : XtraBars.BarButtonItem { }
     public partial class PivotShowColumnTotalsBarItem : XtraBars.BarButtonItem { }
-    public partial class PivotShowGrandTotalsBarItem : XtraBars.BarButtonItem { }
+    public partial class PivotShowGrandTotalsBarItem : XtraBars.BarSubItem { }
     public partial class PivotShowRowGrandTotalsBarItem : XtraBars.BarButtonItem { }
     public partial class PivotShowRowTotalsBarItem : XtraBars.BarButtonItem { }
-    public partial class PivotShowTotalsBarItem : XtraBars.BarButtonItem { }
+    public partial class PivotShowTotalsBarItem : XtraBars.BarSubItem { }
     public partial class PivotToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class QuickAccessHistoryRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class QuickAccessRedoBarItem : XtraBars.BarButtonItem { }
@@ -363,6 +364,7 @@ namespace DevExpress.DashboardWin.Bars
     public partial class TargetDimensionsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class TextBoxEditTextBarItem : XtraBars.BarButtonItem { }
     public partial class TextBoxEditingRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TextBoxEditorRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class TextBoxInsertFieldBarItem : XtraBars.BarButtonItem { }
     public partial class TextBoxToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class TransposeItemBarItem : XtraBars.BarButtonItem { }
@@ -372,29 +374,29 @@ namespace DevExpress.DashboardWin.Bars
     public partial class TreemapBottomRightToTopLeftLayoutDirectionBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapGroupLabelsArgumentAndValueBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapGroupLabelsArgumentBarItem : XtraBars.BarButtonItem { }
-    public partial class TreemapGroupLabelsBarItem : XtraBars.BarButtonItem { }
+    public partial class TreemapGroupLabelsBarItem : XtraBars.BarSubItem { }
     public partial class TreemapGroupLabelsNoneBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapGroupLabelsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class TreemapGroupLabelsValueBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapGroupTooltipsArgumentAndValueBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapGroupTooltipsArgumentBarItem : XtraBars.BarButtonItem { }
-    public partial class TreemapGroupTooltipsBarItem : XtraBars.BarButtonItem { }
+    public partial class TreemapGroupTooltipsBarItem : XtraBars.BarSubItem { }
     public partial class TreemapGroupTooltipsNoneBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapGroupTooltipsValueBarItem : XtraBars.BarButtonItem { }
-    public partial class TreemapLayoutDirectionBarItem : XtraBars.BarButtonItem { }
+    public partial class TreemapLayoutDirectionBarItem : XtraBars.BarSubItem { }
     public partial class TreemapLayoutRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class TreemapSliceAndDiceLayoutAlgorithmBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapSquarifiedLayoutAlgorithmBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapStripedLayoutAlgorithmBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapTileLabelsArgumentAndValueBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapTileLabelsArgumentBarItem : XtraBars.BarButtonItem { }
-    public partial class TreemapTileLabelsBarItem : XtraBars.BarButtonItem { }
+    public partial class TreemapTileLabelsBarItem : XtraBars.BarSubItem { }
     public partial class TreemapTileLabelsNoneBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapTileLabelsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class TreemapTileLabelsValueBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapTileTooltipsArgumentAndValueBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapTileTooltipsArgumentBarItem : XtraBars.BarButtonItem { }
-    public partial class TreemapTileTooltipsBarItem : XtraBars.BarButtonItem { }
+    public partial class TreemapTileTooltipsBarItem : XtraBars.BarSubItem { }
     public partial class TreemapTileTooltipsNoneBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapTileTooltipsValueBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }

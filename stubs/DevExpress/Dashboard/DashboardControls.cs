@@ -52,6 +52,7 @@ namespace DevExpress.DashboardWin
         readonly FlowLayoutPanel panel = new FlowLayoutPanel { Dock = DockStyle.Fill, AutoScroll = true };
         readonly Dictionary<IDashboardDataSource, object> data = new Dictionary<IDashboardDataSource, object>();
         public DashboardViewer() { Controls.Add(panel); }
+        public DashboardViewer(IContainer container) : this() { container?.Add(this); }
         public DataSourceOptionsContainer DataSourceOptions { get; } = new DataSourceOptionsContainer();
         public bool EnableWaitForm { get; set; }
         public event EventHandler<DataLoadingEventArgs> DataLoading;

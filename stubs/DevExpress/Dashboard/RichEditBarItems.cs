@@ -5,33 +5,37 @@ namespace DevExpress.XtraRichEdit.UI
     public partial class AddSpacingAfterParagraphItem : XtraBars.BarButtonItem { }
     public partial class AddSpacingBeforeParagraphItem : XtraBars.BarButtonItem { }
     public partial class CapitalizeEachWordCaseItem : XtraBars.BarButtonItem { }
-    public partial class ChangeFloatingObjectAlignmentItem : XtraBars.BarButtonItem { }
+    public partial class ChangeFloatingObjectAlignmentItem : XtraBars.BarSubItem { }
     public partial class ChangeFloatingObjectFillColorItem : XtraBars.BarButtonItem { }
     public partial class ChangeFloatingObjectOutlineColorItem : XtraBars.BarButtonItem { }
-    public partial class ChangeFloatingObjectOutlineWeightItem : XtraBars.BarButtonItem { }
-    public partial class ChangeFloatingObjectTextWrapTypeItem : XtraBars.BarButtonItem { }
+    public partial class ChangeFloatingObjectOutlineWeightItem : XtraBars.BarEditItem { }
+    public partial class ChangeFloatingObjectTextWrapTypeItem : XtraBars.BarSubItem { }
     public partial class ChangeFontColorItem : XtraBars.BarButtonItem { }
     public partial class ChangeFontHighlightColorItem : XtraBars.BarButtonItem { }
-    public partial class ChangeFontNameItem : XtraBars.BarButtonItem { }
-    public partial class ChangeFontSizeItem : XtraBars.BarButtonItem { }
+    public partial class ChangeFontNameItem : XtraBars.BarEditItem { }
+    public partial class ChangeFontSizeItem : XtraBars.BarEditItem { }
     public partial class ChangePageColorItem : XtraBars.BarButtonItem { }
     public partial class ChangeParagraphBackColorItem : XtraBars.BarButtonItem { }
-    public partial class ChangeParagraphLineSpacingItem : XtraBars.BarButtonItem { }
+    public partial class ChangeParagraphLineSpacingItem : XtraBars.BarSubItem { }
     public partial class ChangeTableBorderColorItem : XtraBars.BarButtonItem { }
-    public partial class ChangeTableBorderLineStyleItem : XtraBars.BarButtonItem { }
-    public partial class ChangeTableBorderLineWeightItem : XtraBars.BarButtonItem { }
-    public partial class ChangeTableBordersItem : XtraBars.BarButtonItem { }
+    public partial class ChangeTableBorderLineStyleItem : XtraBars.BarEditItem { }
+    public partial class ChangeTableBorderLineWeightItem : XtraBars.BarEditItem { }
+    public partial class ChangeTableBordersItem : XtraBars.BarSubItem { }
     public partial class ChangeTableCellsShadingItem : XtraBars.BarButtonItem { }
-    public partial class ChangeTextCaseItem : XtraBars.BarButtonItem { }
+    public partial class ChangeTextCaseItem : XtraBars.BarSubItem { }
     public partial class ClearFormattingItem : XtraBars.BarButtonItem { }
+    public partial class ClipboardRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class CommonRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class CopyItem : XtraBars.BarButtonItem { }
     public partial class CutItem : XtraBars.BarButtonItem { }
     public partial class DecreaseIndentItem : XtraBars.BarButtonItem { }
     public partial class DeleteTableColumnsItem : XtraBars.BarButtonItem { }
-    public partial class DeleteTableElementsItem : XtraBars.BarButtonItem { }
+    public partial class DeleteTableElementsItem : XtraBars.BarSubItem { }
     public partial class DeleteTableItem : XtraBars.BarButtonItem { }
     public partial class DeleteTableRowsItem : XtraBars.BarButtonItem { }
+    public partial class EditingRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class FileOpenItem : XtraBars.BarButtonItem { }
+    public partial class FileRibbonPage : XtraBars.Ribbon.RibbonPage, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class FindItem : XtraBars.BarButtonItem { }
     public partial class FloatingObjectBringForwardItem : XtraBars.BarButtonItem { }
     public partial class FloatingObjectBringForwardSubItem : XtraBars.BarSubItem { }
@@ -44,24 +48,32 @@ namespace DevExpress.XtraRichEdit.UI
     public partial class FloatingPictureToolsArrangePageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class FloatingPictureToolsFormatPage : XtraBars.Ribbon.RibbonPage, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class FloatingPictureToolsShapeStylesPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class FontRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class FontSizeDecreaseItem : XtraBars.BarButtonItem { }
     public partial class FontSizeIncreaseItem : XtraBars.BarButtonItem { }
     public partial class GalleryChangeStyleItem : XtraBars.RibbonGalleryBarItem { }
     public partial class GalleryChangeTableStyleItem : XtraBars.RibbonGalleryBarItem { }
+    public partial class HomeRibbonPage : XtraBars.Ribbon.RibbonPage, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class IllustrationsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class IncreaseIndentItem : XtraBars.BarButtonItem { }
     public partial class InsertBookmarkItem : XtraBars.BarButtonItem { }
     public partial class InsertFloatingPictureItem : XtraBars.BarButtonItem { }
     public partial class InsertHyperlinkItem : XtraBars.BarButtonItem { }
     public partial class InsertPictureItem : XtraBars.BarButtonItem { }
+    public partial class InsertRibbonPage : XtraBars.Ribbon.RibbonPage, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class InsertSymbolItem : XtraBars.BarButtonItem { }
     public partial class InsertTableColumnToLeftItem : XtraBars.BarButtonItem { }
     public partial class InsertTableColumnToRightItem : XtraBars.BarButtonItem { }
     public partial class InsertTableItem : XtraBars.BarButtonItem { }
     public partial class InsertTableRowAboveItem : XtraBars.BarButtonItem { }
     public partial class InsertTableRowBelowItem : XtraBars.BarButtonItem { }
+    public partial class LinksRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class MakeTextLowerCaseItem : XtraBars.BarButtonItem { }
     public partial class MakeTextUpperCaseItem : XtraBars.BarButtonItem { }
     public partial class MergeTableCellsItem : XtraBars.BarButtonItem { }
+    public partial class PageBackgroundRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class PageLayoutRibbonPage : XtraBars.Ribbon.RibbonPage, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ParagraphRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class PasteItem : XtraBars.BarButtonItem { }
     public partial class PasteSpecialItem : XtraBars.BarButtonItem { }
     public partial class RedoItem : XtraBars.BarButtonItem { }
@@ -71,7 +83,7 @@ namespace DevExpress.XtraRichEdit.UI
     public partial class ResetTableCellsAllBordersItem : XtraBars.BarButtonItem { }
     public partial class SelectTableCellItem : XtraBars.BarButtonItem { }
     public partial class SelectTableColumnItem : XtraBars.BarButtonItem { }
-    public partial class SelectTableElementsItem : XtraBars.BarButtonItem { }
+    public partial class SelectTableElementsItem : XtraBars.BarSubItem { }
     public partial class SelectTableItem : XtraBars.BarButtonItem { }
     public partial class SelectTableRowItem : XtraBars.BarButtonItem { }
     public partial class SetDoubleParagraphSpacingItem : XtraBars.BarButtonItem { }
@@ -99,6 +111,18 @@ namespace DevExpress.XtraRichEdit.UI
     public partial class ShowTablePropertiesFormItem : XtraBars.BarButtonItem { }
     public partial class SplitTableItem : XtraBars.BarButtonItem { }
     public partial class StylesRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class SymbolsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TableAlignmentRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TableCellSizeRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TableDesignRibbonPage : XtraBars.Ribbon.RibbonPage, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TableDrawBordersRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TableLayoutRibbonPage : XtraBars.Ribbon.RibbonPage, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TableMergeRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TableRowsAndColumnsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TableStyleOptionsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TableStylesRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TableTableRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TablesRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
     public partial class ToggleBandedColumnsItem : XtraBars.BarCheckItem { }
     public partial class ToggleBandedRowsItem : XtraBars.BarCheckItem { }
     public partial class ToggleBulletedListItem : XtraBars.BarCheckItem { }
@@ -123,7 +147,7 @@ namespace DevExpress.XtraRichEdit.UI
     public partial class ToggleShowTableGridLinesItem : XtraBars.BarCheckItem { }
     public partial class ToggleShowWhitespaceItem : XtraBars.BarCheckItem { }
     public partial class ToggleTableAutoFitContentsItem : XtraBars.BarCheckItem { }
-    public partial class ToggleTableAutoFitItem : XtraBars.BarCheckItem { }
+    public partial class ToggleTableAutoFitItem : XtraBars.BarSubItem { }
     public partial class ToggleTableAutoFitWindowItem : XtraBars.BarCheckItem { }
     public partial class ToggleTableCellsAllBordersItem : XtraBars.BarCheckItem { }
     public partial class ToggleTableCellsBottomBorderItem : XtraBars.BarCheckItem { }
