@@ -51,7 +51,8 @@ namespace DevExpress.DashboardWin
         Dashboard dashboard;
         readonly FlowLayoutPanel panel = new FlowLayoutPanel { Dock = DockStyle.Fill, AutoScroll = true };
         readonly Dictionary<IDashboardDataSource, object> data = new Dictionary<IDashboardDataSource, object>();
-        public DashboardViewer() { Controls.Add(panel); }
+        public DashboardViewer() { Controls.Add(panel); panel.Resize += (s, e) => { foreach (Control c in panel.Controls) c.Width = BoxWidth; }; }
+        int BoxWidth => Math.Max(200, panel.ClientSize.Width - 25);
         public DashboardViewer(IContainer container) : this() { container?.Add(this); }
         public DataSourceOptionsContainer DataSourceOptions { get; } = new DataSourceOptionsContainer();
         public bool EnableWaitForm { get; set; }
@@ -136,7 +137,7 @@ namespace DevExpress.DashboardWin
                         grid.Columns.Add(new DataGridViewTextBoxColumn { DataPropertyName = di.DataMember, HeaderText = di.Name ?? di.DataMember, Name = di.UniqueName ?? di.DataMember });
                     }
                     if (list != null) grid.DataSource = list;
-                    var box = new GroupBox { Text = item.ShowCaption ? (item.Name ?? item.ComponentName) : "", Width = Math.Max(200, Width - 30), Height = 220 };
+                    var box = new GroupBox { Text = item.ShowCaption ? (item.Name ?? item.ComponentName) : "", Width = BoxWidth, Height = 220 };
                     box.Controls.Add(grid);
                     panel.Controls.Add(box);
                     ItemControls[item.ComponentName ?? ""] = grid;
