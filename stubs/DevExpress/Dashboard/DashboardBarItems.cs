@@ -4,9 +4,9 @@ namespace DevExpress.DashboardWin.Bars
     using DevExpress;
     public partial class AddCalculatedFieldBarItem : XtraBars.BarButtonItem { }
     public partial class AddQueryBarItem : XtraBars.BarButtonItem { }
-    public partial class BoundImageToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class BubbleMapToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class CardsToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class BoundImageToolsRibbonPageCategory : DashboardRibbonPageCategory { }
+    public partial class BubbleMapToolsRibbonPageCategory : DashboardRibbonPageCategory { }
+    public partial class CardsToolsRibbonPageCategory : DashboardRibbonPageCategory { }
     public partial class ChangeWeightedLegendTypeBarItem : XtraBars.BarSubItem { }
     public partial class ChartAreaSeriesGalleryGroup : XtraBars.Ribbon.GalleryItemGroup { }
     public partial class ChartAreaSeriesGalleryItem : XtraBars.Ribbon.GalleryItem { }
@@ -22,7 +22,7 @@ namespace DevExpress.DashboardWin.Bars
     public partial class ChartHighLowCloseSeriesGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class ChartInsideHorizontalLegendGalleryGroup : XtraBars.Ribbon.GalleryItemGroup { }
     public partial class ChartInsideVerticalLegendGalleryGroup : XtraBars.Ribbon.GalleryItemGroup { }
-    public partial class ChartLayoutPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ChartLayoutPageGroup : DashboardRibbonPageGroup { }
     public partial class ChartLegendInsideBottomCenterHorizontalGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class ChartLegendInsideBottomCenterVerticalGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class ChartLegendInsideBottomLeftHorizontalGalleryItem : XtraBars.Ribbon.GalleryItem { }
@@ -45,7 +45,7 @@ namespace DevExpress.DashboardWin.Bars
     public partial class ChartLegendOutsideTopLeftVerticalGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class ChartLegendOutsideTopRightHorizontalGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class ChartLegendOutsideTopRightVerticalGalleryItem : XtraBars.Ribbon.GalleryItem { }
-    public partial class ChartLegendPositionPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ChartLegendPositionPageGroup : DashboardRibbonPageGroup { }
     public partial class ChartLineSeriesGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class ChartOutsideHorizontalLegendGalleryGroup : XtraBars.Ribbon.GalleryItemGroup { }
     public partial class ChartOutsideVerticalLegendGalleryGroup : XtraBars.Ribbon.GalleryItemGroup { }
@@ -65,26 +65,26 @@ namespace DevExpress.DashboardWin.Bars
     public partial class ChartStepAreaSeriesGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class ChartStepLineSeriesGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class ChartStockSeriesGalleryItem : XtraBars.Ribbon.GalleryItem { }
-    public partial class ChartStylePageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ChartStylePageGroup : DashboardRibbonPageGroup { }
     public partial class ChartTargetDimensionsArgumentsBarItem : XtraBars.BarButtonItem { }
     public partial class ChartTargetDimensionsPointsBarItem : XtraBars.BarButtonItem { }
     public partial class ChartTargetDimensionsSeriesBarItem : XtraBars.BarButtonItem { }
-    public partial class ChartToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ChartToolsRibbonPageCategory : DashboardRibbonPageCategory { }
     public partial class ChartWeightedSeriesGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class ChartXAxisSettingsBarItem : XtraBars.BarButtonItem { }
     public partial class ChartYAxisSettingsBarItem : XtraBars.BarButtonItem { }
     public partial class ChoroplethMapShapeLabelsAttributeBarItem : XtraBars.BarButtonItem { }
-    public partial class ChoroplethMapToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ChoroplethMapToolsRibbonPageCategory : DashboardRibbonPageCategory { }
     public partial class ClearDataSourceFilterBarItem : XtraBars.BarButtonItem { }
     public partial class ClearFilterBarItem : XtraBars.BarButtonItem { }
-    public partial class ColoringOptionsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ColoringOptionsRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class ComboBoxCheckedTypeBarItem : XtraBars.BarButtonItem { }
     public partial class ComboBoxStandardTypeBarItem : XtraBars.BarButtonItem { }
-    public partial class CommonItemDesignRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class CommonItemDesignRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class ContentArrangeInColumnsBarItem : XtraBars.BarButtonItem { }
     public partial class ContentArrangeInRowsBarItem : XtraBars.BarButtonItem { }
     public partial class ContentArrangementCountBarItem : XtraBars.BarEditItem { }
-    public partial class ContentArrangementRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ContentArrangementRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class ContentAutoArrangeBarItem : XtraBars.BarButtonItem { }
     public partial class ConvertDashboardItemTypeBarItem : XtraBars.BarSubItem { }
     public partial class ConvertGeoPointMapBaseBarItem : XtraBars.BarLinkContainerItem { }
@@ -110,15 +110,15 @@ namespace DevExpress.DashboardWin.Bars
     public partial class CrossDataSourceFilteringBarItem : XtraBars.BarButtonItem { }
     public partial class DashboardAutomaticUpdatesBarItem : XtraBars.BarButtonItem { }
     public partial class DashboardColorSchemeBarItem : XtraBars.BarButtonItem { }
-    public partial class DashboardDesignRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class DashboardItemDesignRibbonPage : XtraBars.Ribbon.RibbonPage, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class DashboardDesignRibbonPageGroup : DashboardRibbonPageGroup { }
+    public partial class DashboardItemDesignRibbonPage : DashboardRibbonPage { }
     public partial class DashboardParametersBarItem : XtraBars.BarButtonItem { }
     public partial class DashboardSkinsBarItem : XtraBars.RibbonGalleryBarItem { }
     public partial class DashboardTitleBarItem : XtraBars.BarButtonItem { }
-    public partial class DataRibbonPage : XtraBars.Ribbon.RibbonPage, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class DataSourceFilteringRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class DataSourceRibbonPage : XtraBars.Ribbon.RibbonPage, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class DataSourceRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class DataRibbonPage : DashboardRibbonPage { }
+    public partial class DataSourceFilteringRibbonPageGroup : DashboardRibbonPageGroup { }
+    public partial class DataSourceRibbonPage : DashboardRibbonPage { }
+    public partial class DataSourceRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class DeleteDataSourceBarItem : XtraBars.BarButtonItem { }
     public partial class DeleteGroupBarItem : XtraBars.BarButtonItem { }
     public partial class DeleteItemBarItem : XtraBars.BarButtonItem { }
@@ -141,17 +141,17 @@ namespace DevExpress.DashboardWin.Bars
     public partial class EditQueryFilterBarItem : XtraBars.BarButtonItem { }
     public partial class EditRulesBarItem : XtraBars.BarButtonItem { }
     public partial class EditSqlConnectionBarItem : XtraBars.BarButtonItem { }
-    public partial class ExtractSourceRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ExtractSourceRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class FileNewBarItem : XtraBars.BarButtonItem { }
     public partial class FileOpenBarItem : XtraBars.BarButtonItem { }
-    public partial class FileRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class FileRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class FileSaveAsBarItem : XtraBars.BarButtonItem { }
     public partial class FileSaveBarItem : XtraBars.BarButtonItem { }
-    public partial class FilterElementItemOptionsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class FilterElementItemOptionsRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class FilterElementShowAllValueBarItem : XtraBars.BarButtonItem { }
-    public partial class FilterElementToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class FilterElementTypeRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class FilteringRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class FilterElementToolsRibbonPageCategory : DashboardRibbonPageCategory { }
+    public partial class FilterElementTypeRibbonPageGroup : DashboardRibbonPageGroup { }
+    public partial class FilteringRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class GalleryChartLegendPositionItem : XtraBars.RibbonGalleryBarItem { }
     public partial class GalleryChartSeriesTypeItem : XtraBars.RibbonGalleryBarItem { }
     public partial class GalleryMapLegendPositionItem : XtraBars.RibbonGalleryBarItem { }
@@ -164,32 +164,32 @@ namespace DevExpress.DashboardWin.Bars
     public partial class GaugeStyleLeftQuarterCircularBarItem : XtraBars.BarButtonItem { }
     public partial class GaugeStyleLinearHorizontalBarItem : XtraBars.BarButtonItem { }
     public partial class GaugeStyleLinearVerticalBarItem : XtraBars.BarButtonItem { }
-    public partial class GaugeStyleRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class GaugeStyleRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class GaugeStyleRightQuarterCircularBarItem : XtraBars.BarButtonItem { }
     public partial class GaugeStyleThreeForthCircularBarItem : XtraBars.BarButtonItem { }
-    public partial class GaugesLabelsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class GaugesToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class GaugesLabelsRibbonPageGroup : DashboardRibbonPageGroup { }
+    public partial class GaugesToolsRibbonPageCategory : DashboardRibbonPageCategory { }
     public partial class GeoPointMapClusterizationBarItem : XtraBars.BarButtonItem { }
-    public partial class GeoPointMapClusterizationRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class GeoPointMapToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class GeoPointMapClusterizationRibbonPageGroup : DashboardRibbonPageGroup { }
+    public partial class GeoPointMapToolsRibbonPageCategory : DashboardRibbonPageCategory { }
     public partial class GridAutoFitToContentsColumnWidthModeBarItem : XtraBars.BarButtonItem { }
     public partial class GridAutoFitToGridColumnWidthModeBarItem : XtraBars.BarButtonItem { }
     public partial class GridBandedRowsBarItem : XtraBars.BarButtonItem { }
     public partial class GridColumnHeadersBarItem : XtraBars.BarButtonItem { }
-    public partial class GridColumnWidthModeRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class GridColumnWidthModeRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class GridHorizontalLinesBarItem : XtraBars.BarButtonItem { }
-    public partial class GridLayoutRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class GridLayoutRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class GridMergeCellsBarItem : XtraBars.BarButtonItem { }
-    public partial class GridStyleRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class GridToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class GridStyleRibbonPageGroup : DashboardRibbonPageGroup { }
+    public partial class GridToolsRibbonPageCategory : DashboardRibbonPageCategory { }
     public partial class GridVerticalLinesBarItem : XtraBars.BarButtonItem { }
     public partial class GridWordWrapBarItem : XtraBars.BarButtonItem { }
     public partial class GroupIgnoreMasterFilterBarItem : XtraBars.BarButtonItem { }
     public partial class GroupMasterFilterBarItem : XtraBars.BarButtonItem { }
-    public partial class GroupOperationRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class GroupToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class HistoryRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class HomeRibbonPage : XtraBars.Ribbon.RibbonPage, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class GroupOperationRibbonPageGroup : DashboardRibbonPageGroup { }
+    public partial class GroupToolsRibbonPageCategory : DashboardRibbonPageCategory { }
+    public partial class HistoryRibbonPageGroup : DashboardRibbonPageGroup { }
+    public partial class HomeRibbonPage : DashboardRibbonPage { }
     public partial class IgnoreMasterFiltersBarItem : XtraBars.BarButtonItem { }
     public partial class ImageAlignmentBottomCenterBarItem : XtraBars.BarButtonItem { }
     public partial class ImageAlignmentBottomLeftBarItem : XtraBars.BarButtonItem { }
@@ -197,19 +197,19 @@ namespace DevExpress.DashboardWin.Bars
     public partial class ImageAlignmentCenterCenterBarItem : XtraBars.BarButtonItem { }
     public partial class ImageAlignmentCenterLeftBarItem : XtraBars.BarButtonItem { }
     public partial class ImageAlignmentCenterRightBarItem : XtraBars.BarButtonItem { }
-    public partial class ImageAlignmentRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ImageAlignmentRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class ImageAlignmentTopCenterBarItem : XtraBars.BarButtonItem { }
     public partial class ImageAlignmentTopLeftBarItem : XtraBars.BarButtonItem { }
     public partial class ImageAlignmentTopRightBarItem : XtraBars.BarButtonItem { }
     public partial class ImageImportBarItem : XtraBars.BarButtonItem { }
     public partial class ImageLoadBarItem : XtraBars.BarButtonItem { }
-    public partial class ImageOpenRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ImageOpenRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class ImageSizeModeClipBarItem : XtraBars.BarButtonItem { }
-    public partial class ImageSizeModeRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ImageSizeModeRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class ImageSizeModeSqueezeBarItem : XtraBars.BarButtonItem { }
     public partial class ImageSizeModeStretchBarItem : XtraBars.BarButtonItem { }
     public partial class ImageSizeModeZoomBarItem : XtraBars.BarButtonItem { }
-    public partial class ImageToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ImageToolsRibbonPageCategory : DashboardRibbonPageCategory { }
     public partial class InsertBoundImageBarItem : XtraBars.BarButtonItem { }
     public partial class InsertBubbleMapBarItem : XtraBars.BarButtonItem { }
     public partial class InsertCardsBarItem : XtraBars.BarButtonItem { }
@@ -229,13 +229,13 @@ namespace DevExpress.DashboardWin.Bars
     public partial class InsertPiesBarItem : XtraBars.BarButtonItem { }
     public partial class InsertPivotBarItem : XtraBars.BarButtonItem { }
     public partial class InsertRangeFilterBarItem : XtraBars.BarButtonItem { }
-    public partial class InsertRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class InsertRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class InsertScatterChartBarItem : XtraBars.BarButtonItem { }
     public partial class InsertTextBoxBarItem : XtraBars.BarButtonItem { }
     public partial class InsertTreeViewBarItem : XtraBars.BarButtonItem { }
     public partial class InsertTreemapBarItem : XtraBars.BarButtonItem { }
-    public partial class InteractivitySettingsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class ItemOperationRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class InteractivitySettingsRibbonPageGroup : DashboardRibbonPageGroup { }
+    public partial class ItemOperationRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class ListBoxCheckedTypeBarItem : XtraBars.BarButtonItem { }
     public partial class ListBoxRadioTypeBarItem : XtraBars.BarButtonItem { }
     public partial class ManualGridColumnWidthModeBarItem : XtraBars.BarButtonItem { }
@@ -253,7 +253,7 @@ namespace DevExpress.DashboardWin.Bars
     public partial class MapLegendBottomLeftVerticalGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class MapLegendBottomRightHorizontalGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class MapLegendBottomRightVerticalGalleryItem : XtraBars.Ribbon.GalleryItem { }
-    public partial class MapLegendPositionPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class MapLegendPositionPageGroup : DashboardRibbonPageGroup { }
     public partial class MapLegendTopCenterHorizontalGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class MapLegendTopCenterVerticalGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class MapLegendTopLeftHorizontalGalleryItem : XtraBars.Ribbon.GalleryItem { }
@@ -262,11 +262,11 @@ namespace DevExpress.DashboardWin.Bars
     public partial class MapLegendTopRightVerticalGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class MapLoadBarItem : XtraBars.BarButtonItem { }
     public partial class MapLockNavigationBarItem : XtraBars.BarButtonItem { }
-    public partial class MapNavigationPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class MapNavigationPageGroup : DashboardRibbonPageGroup { }
     public partial class MapNorthAmericaBarItem : XtraBars.BarButtonItem { }
-    public partial class MapShapeLabelsAttributePageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class MapShapeLabelsAttributePageGroup : DashboardRibbonPageGroup { }
     public partial class MapShapeTitleAttributeBarItem : XtraBars.BarButtonItem { }
-    public partial class MapShapefileRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class MapShapefileRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class MapShowLegendBarItem : XtraBars.BarButtonItem { }
     public partial class MapSouthAmericaBarItem : XtraBars.BarButtonItem { }
     public partial class MapUSABarItem : XtraBars.BarButtonItem { }
@@ -280,7 +280,7 @@ namespace DevExpress.DashboardWin.Bars
     public partial class MapWeightedLegendTopRightGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class MapWorldCountriesBarItem : XtraBars.BarButtonItem { }
     public partial class MasterFilterBarItem : XtraBars.BarButtonItem { }
-    public partial class MasterFilterRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class MasterFilterRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class MultipleValuesMasterFilterBarItem : XtraBars.BarButtonItem { }
     public partial class NewDataSourceBarItem : XtraBars.BarButtonItem { }
     public partial class PieLabelsDataLabelArgumentBarItem : XtraBars.BarButtonItem { }
@@ -292,7 +292,7 @@ namespace DevExpress.DashboardWin.Bars
     public partial class PieLabelsDataLabelsPercentBarItem : XtraBars.BarButtonItem { }
     public partial class PieLabelsDataLabelsValueAndPercentBarItem : XtraBars.BarButtonItem { }
     public partial class PieLabelsDataLabelsValueBarItem : XtraBars.BarButtonItem { }
-    public partial class PieLabelsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class PieLabelsRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class PieLabelsTooltipsArgumentAndPercentBarItem : XtraBars.BarButtonItem { }
     public partial class PieLabelsTooltipsArgumentAndValueBarItem : XtraBars.BarButtonItem { }
     public partial class PieLabelsTooltipsArgumentBarItem : XtraBars.BarButtonItem { }
@@ -302,29 +302,29 @@ namespace DevExpress.DashboardWin.Bars
     public partial class PieLabelsTooltipsValueAndPercentBarItem : XtraBars.BarButtonItem { }
     public partial class PieLabelsTooltipsValueBarItem : XtraBars.BarButtonItem { }
     public partial class PieMapIsWeightedBarItem : XtraBars.BarButtonItem { }
-    public partial class PieMapOptionsPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class PieMapToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class PieMapOptionsPageGroup : DashboardRibbonPageGroup { }
+    public partial class PieMapToolsRibbonPageCategory : DashboardRibbonPageCategory { }
     public partial class PieShowCaptionsBarItem : XtraBars.BarButtonItem { }
     public partial class PieStyleDonutBarItem : XtraBars.BarButtonItem { }
     public partial class PieStylePieBarItem : XtraBars.BarButtonItem { }
-    public partial class PieStyleRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class PieStyleRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class PieTargetDimensionsArgumentsBarItem : XtraBars.BarButtonItem { }
     public partial class PieTargetDimensionsPointsBarItem : XtraBars.BarButtonItem { }
     public partial class PieTargetDimensionsSeriesBarItem : XtraBars.BarButtonItem { }
     public partial class PieTooltipsBarItem : XtraBars.BarSubItem { }
-    public partial class PiesToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class PiesToolsRibbonPageCategory : DashboardRibbonPageCategory { }
     public partial class PivotAutoExpandColumnBarItem : XtraBars.BarButtonItem { }
     public partial class PivotAutoExpandRowBarItem : XtraBars.BarButtonItem { }
     public partial class PivotInitialStateBarItem : XtraBars.BarSubItem { }
-    public partial class PivotLayoutRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class PivotLayoutRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class PivotShowColumnGrandTotalsBarItem : XtraBars.BarButtonItem { }
     public partial class PivotShowColumnTotalsBarItem : XtraBars.BarButtonItem { }
     public partial class PivotShowGrandTotalsBarItem : XtraBars.BarSubItem { }
     public partial class PivotShowRowGrandTotalsBarItem : XtraBars.BarButtonItem { }
     public partial class PivotShowRowTotalsBarItem : XtraBars.BarButtonItem { }
     public partial class PivotShowTotalsBarItem : XtraBars.BarSubItem { }
-    public partial class PivotToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class QuickAccessHistoryRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class PivotToolsRibbonPageCategory : DashboardRibbonPageCategory { }
+    public partial class QuickAccessHistoryRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class QuickAccessRedoBarItem : XtraBars.BarButtonItem { }
     public partial class QuickAccessUndoBarItem : XtraBars.BarButtonItem { }
     public partial class RangeAreaSeriesGalleryGroup : XtraBars.Ribbon.GalleryItemGroup { }
@@ -332,9 +332,9 @@ namespace DevExpress.DashboardWin.Bars
     public partial class RangeBarSeriesGalleryGroup : XtraBars.Ribbon.GalleryItemGroup { }
     public partial class RangeBarSeriesGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class RangeFilterEditDateTimePeriodsBarItem : XtraBars.BarButtonItem { }
-    public partial class RangeFilterInteractivityRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class RangeFilterSeriesTypeRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class RangeFilterToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class RangeFilterInteractivityRibbonPageGroup : DashboardRibbonPageGroup { }
+    public partial class RangeFilterSeriesTypeRibbonPageGroup : DashboardRibbonPageGroup { }
+    public partial class RangeFilterToolsRibbonPageCategory : DashboardRibbonPageCategory { }
     public partial class RangeFullStackedAreaSeriesGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class RangeFullStackedBarSeriesGalleryItem : XtraBars.Ribbon.GalleryItem { }
     public partial class RangeFullStackedLineSeriesGalleryItem : XtraBars.Ribbon.GalleryItem { }
@@ -347,36 +347,36 @@ namespace DevExpress.DashboardWin.Bars
     public partial class RemoveDataItemsBarItem : XtraBars.BarButtonItem { }
     public partial class RenameDataSourceBarItem : XtraBars.BarButtonItem { }
     public partial class RenameQueryBarItem : XtraBars.BarButtonItem { }
-    public partial class ScatterChartLayoutPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class ScatterChartLegendPositionPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ScatterChartLayoutPageGroup : DashboardRibbonPageGroup { }
+    public partial class ScatterChartLegendPositionPageGroup : DashboardRibbonPageGroup { }
     public partial class ScatterChartPointLabelOptionsBarItem : XtraBars.BarButtonItem { }
-    public partial class ScatterChartPointLabelPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ScatterChartPointLabelPageGroup : DashboardRibbonPageGroup { }
     public partial class ScatterChartRotateBarItem : XtraBars.BarButtonItem { }
     public partial class ScatterChartShowLegendBarItem : XtraBars.BarButtonItem { }
-    public partial class ScatterChartToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ScatterChartToolsRibbonPageCategory : DashboardRibbonPageCategory { }
     public partial class ScatterChartXAxisSettingsBarItem : XtraBars.BarButtonItem { }
     public partial class ScatterChartYAxisSettingsBarItem : XtraBars.BarButtonItem { }
     public partial class ServerModeBarItem : XtraBars.BarButtonItem { }
     public partial class SetCurrencyCultureBarItem : XtraBars.BarButtonItem { }
     public partial class ShowItemCaptionBarItem : XtraBars.BarButtonItem { }
-    public partial class SkinsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class SqlDataSourceQueryRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class TargetDimensionsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class SkinsRibbonPageGroup : DashboardRibbonPageGroup { }
+    public partial class SqlDataSourceQueryRibbonPageGroup : DashboardRibbonPageGroup { }
+    public partial class TargetDimensionsRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class TextBoxEditTextBarItem : XtraBars.BarButtonItem { }
-    public partial class TextBoxEditingRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
-    public partial class TextBoxEditorRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TextBoxEditingRibbonPageGroup : DashboardRibbonPageGroup { }
+    public partial class TextBoxEditorRibbonPageCategory : DashboardRibbonPageCategory { }
     public partial class TextBoxInsertFieldBarItem : XtraBars.BarButtonItem { }
-    public partial class TextBoxToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TextBoxToolsRibbonPageCategory : DashboardRibbonPageCategory { }
     public partial class TransposeItemBarItem : XtraBars.BarButtonItem { }
     public partial class TreeViewAutoExpandBarItem : XtraBars.BarButtonItem { }
-    public partial class TreeViewLayoutRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TreeViewLayoutRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class TreemapBottomLeftToTopRightLayoutDirectionBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapBottomRightToTopLeftLayoutDirectionBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapGroupLabelsArgumentAndValueBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapGroupLabelsArgumentBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapGroupLabelsBarItem : XtraBars.BarSubItem { }
     public partial class TreemapGroupLabelsNoneBarItem : XtraBars.BarButtonItem { }
-    public partial class TreemapGroupLabelsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TreemapGroupLabelsRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class TreemapGroupLabelsValueBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapGroupTooltipsArgumentAndValueBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapGroupTooltipsArgumentBarItem : XtraBars.BarButtonItem { }
@@ -384,7 +384,7 @@ namespace DevExpress.DashboardWin.Bars
     public partial class TreemapGroupTooltipsNoneBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapGroupTooltipsValueBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapLayoutDirectionBarItem : XtraBars.BarSubItem { }
-    public partial class TreemapLayoutRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TreemapLayoutRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class TreemapSliceAndDiceLayoutAlgorithmBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapSquarifiedLayoutAlgorithmBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapStripedLayoutAlgorithmBarItem : XtraBars.BarButtonItem { }
@@ -392,14 +392,14 @@ namespace DevExpress.DashboardWin.Bars
     public partial class TreemapTileLabelsArgumentBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapTileLabelsBarItem : XtraBars.BarSubItem { }
     public partial class TreemapTileLabelsNoneBarItem : XtraBars.BarButtonItem { }
-    public partial class TreemapTileLabelsRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TreemapTileLabelsRibbonPageGroup : DashboardRibbonPageGroup { }
     public partial class TreemapTileLabelsValueBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapTileTooltipsArgumentAndValueBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapTileTooltipsArgumentBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapTileTooltipsBarItem : XtraBars.BarSubItem { }
     public partial class TreemapTileTooltipsNoneBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapTileTooltipsValueBarItem : XtraBars.BarButtonItem { }
-    public partial class TreemapToolsRibbonPageCategory : DevExpress.DashboardWin.Bars.DashboardRibbonPageCategory, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class TreemapToolsRibbonPageCategory : DashboardRibbonPageCategory { }
     public partial class TreemapTopLeftToBottomRightLayoutDirectionBarItem : XtraBars.BarButtonItem { }
     public partial class TreemapTopRightToBottomLeftLayoutDirectionBarItem : XtraBars.BarButtonItem { }
     public partial class UndoBarItem : XtraBars.BarButtonItem { }
@@ -407,9 +407,9 @@ namespace DevExpress.DashboardWin.Bars
     public partial class UpdateDataBarItem : XtraBars.BarButtonItem { }
     public partial class UseGlobalColorsBarItem : XtraBars.BarButtonItem { }
     public partial class UseLocalColorsBarItem : XtraBars.BarButtonItem { }
-    public partial class ViewRibbonPage : XtraBars.Ribbon.RibbonPage, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class ViewRibbonPage : DashboardRibbonPage { }
     public partial class WeightedLegendLinearBarItem : XtraBars.BarButtonItem { }
     public partial class WeightedLegendNestedBarItem : XtraBars.BarButtonItem { }
     public partial class WeightedLegendNoneBarItem : XtraBars.BarButtonItem { }
-    public partial class WeightedLegendPageGroup : XtraBars.Ribbon.RibbonPageGroup, System.ComponentModel.ISupportInitialize { void System.ComponentModel.ISupportInitialize.BeginInit() { } void System.ComponentModel.ISupportInitialize.EndInit() { } }
+    public partial class WeightedLegendPageGroup : DashboardRibbonPageGroup { }
 }

@@ -252,9 +252,23 @@ namespace DevExpress.DashboardWin.Bars
         void ISupportInitialize.EndInit() { }
     }
     /// <summary>A category of the designer's contextual ribbon pages, shown for the items of one kind.</summary>
-    public partial class DashboardRibbonPageCategory : XtraBars.Ribbon.RibbonPageCategory
+    public partial class DashboardRibbonPageCategory : XtraBars.Ribbon.RibbonPageCategory, ISupportInitialize
     {
         public new DashboardDesigner Control { get; set; }
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
+    }
+    /// <summary>A page of the designer's ribbon.</summary>
+    public partial class DashboardRibbonPage : XtraBars.Ribbon.RibbonPage, ISupportInitialize
+    {
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
+    }
+    /// <summary>A group of the designer's ribbon.</summary>
+    public partial class DashboardRibbonPageGroup : XtraBars.Ribbon.RibbonPageGroup, ISupportInitialize
+    {
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
     }
     /// <summary>The designer's File menu (backstage view): hidden until opened.</summary>
     public partial class DashboardBackstageViewControl : XtraBars.Ribbon.BackstageViewControl, ISupportInitialize
