@@ -25,15 +25,17 @@ Public Class DashboardSQLDataHelper
     End Sub
 
     ''' <summary>
-    ''' Reads each source's table again, so a reload of the dashboard shows the current rows.
+    ''' Runs each source's query again into its own table (the rows are replaced, the columns kept), so a
+    ''' reload of the dashboard shows the current data. A table that does not carry its query is left as it is.
     ''' </summary>
     Public Sub obnovSqlData(ByVal lAplikaciaData As AplikaciaData)
         For Each oZdroj As DashboardSQLDataSource In Me.ZoznamDataSource.Values
-            If String.IsNullOrEmpty(oZdroj.Tabulka) Then Continue For
-            Using oRaw As New RawDataHelper(lAplikaciaData, oZdroj.Tabulka, String.Empty)
-                oRaw.PripravDataTable()
-                If oRaw.oDataTable IsNot Nothing Then oZdroj.DataSource = oRaw.oDataTable.Copy()
-            End Using
+            Dim oTabulka = TryCast(oZdroj.DataSource, prireNexTable)
+            If oTabulka Is Nothing OrElse String.IsNullOrEmpty(oTabulka.SqlVyraz) Then Continue For
+            ' As the BI overview reads its data: the helper fills the table it is given and keeps no hold of it.
+            Dim oRaw As New RawDataHelper(lAplikaciaData, oTabulka.SqlVyraz, oTabulka.TypTabulky, False)
+            oRaw.rozsahVsetky = 1
+            oRaw.PripravDataTable(oTabulka)
         Next
     End Sub
 
