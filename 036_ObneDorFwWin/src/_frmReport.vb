@@ -87,7 +87,7 @@ Public Class SaveCommandHandler1
         RepxFile = SaveRepxFile
     End Sub
 
-    Public Overridable Sub HandleCommand(ByVal command As ReportCommand, ByVal args() As Object, ByRef handled As Boolean) Implements ICommandHandler.HandleCommand
+    Public Overridable Sub HandleCommand(ByVal command As ReportCommand, ByVal args() As Object, ByRef handled As Boolean)
         If Not CanHandleCommand(command) Then
             ' Other commands keep handled unchanged, so the designer processes them itself.
             Return
@@ -96,8 +96,18 @@ Public Class SaveCommandHandler1
         handled = True
     End Sub
 
-    Public Overridable Function CanHandleCommand(ByVal command As ReportCommand) As Boolean Implements ICommandHandler.CanHandleCommand
+    Public Overridable Function CanHandleCommand(ByVal command As ReportCommand) As Boolean
         Return command = ReportCommand.SaveFile Or command = ReportCommand.SaveFileAs
+    End Function
+
+    ' The designer's command interface passes no "handled" flag and asks CanHandleCommand with useNextHandler.
+    Private Sub HandleCommandDesignera(ByVal command As ReportCommand, ByVal args() As Object) Implements ICommandHandler.HandleCommand
+        HandleCommand(command, args, False)
+    End Sub
+
+    Private Function CanHandleCommandDesignera(ByVal command As ReportCommand, ByRef useNextHandler As Boolean) As Boolean Implements ICommandHandler.CanHandleCommand
+        useNextHandler = Not CanHandleCommand(command)
+        Return Not useNextHandler
     End Function
 
     Public Sub Save()

@@ -12,7 +12,6 @@ Partial Public Class uPanelRpx
     Inherits System.Windows.Forms.UserControl
     Implements IPanelRozlozenia
 
-    Private Property Panel As XRDesignPanel
 
     ''' <summary>
     ''' Returns True when printing may go ahead. It asks the user only when a dispatch-list

@@ -9,7 +9,6 @@ Partial Public Class uPanelRpx
 
     Implements IPanelRozlozenia
 
-    Private Property oInfoList As InfoList
 
     Private Sub ExportSend(lTypExportuRpt As TypExportuRpt, editRtf As Boolean)
         If lTypExportuRpt Is Nothing Then

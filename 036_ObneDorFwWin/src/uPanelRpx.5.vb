@@ -602,3 +602,87 @@ Public Class printSettingsSun
         Return dialog
     End Function
 End Class
+
+''' <summary>
+''' The report designer window in its ribbon form: one design panel (through its MDI controller) that edits
+''' the opened report. jeReadOnly forbids saving, jezmena/bolizmeny track unsaved changes, and the window's
+''' title (GetTextOkna) shows the layout file and a change mark.
+''' </summary>
+Public Class RRD_MainForm
+    Inherits DevExpress.XtraReports.UserDesigner.XRDesignRibbonForm
+
+    Public WithEvents xrDesignMdiController1 As New DevExpress.XtraReports.UserDesigner.XRDesignMdiController
+    Public Property jeReadOnly As Boolean
+    Public Property jezmena As Boolean
+    Public Property bolizmeny As Boolean
+    Private ReadOnly oAplikaciaWin As AplikaciaWin
+
+    Public Sub New(lAplikaciaWin As AplikaciaWin)
+        oAplikaciaWin = lAplikaciaWin
+        xrDesignMdiController1.ActiveDesignPanel = DesignPanel
+        AddHandler DesignPanel.ReportStateChanged, AddressOf PanelReportStateChanged
+    End Sub
+
+    Public ReadOnly Property Panel As DevExpress.XtraReports.UserDesigner.XRDesignPanel
+        Get
+            Return xrDesignMdiController1.ActiveDesignPanel
+        End Get
+    End Property
+
+    Private Sub PanelReportStateChanged(sender As Object, e As EventArgs)
+        If Panel.ReportState = DevExpress.XtraReports.UserDesigner.ReportState.Changed Then
+            jezmena = True
+            bolizmeny = True
+            GetTextOkna()
+        End If
+    End Sub
+
+    Public Sub GetTextOkna()
+        Text = ReportDesignerSun.TextOkna(Panel.FileName, jeReadOnly, jezmena)
+    End Sub
+
+End Class
+
+''' <summary>
+''' The classic report designer window: its design panel edits the opened report; the same read-only and
+''' change tracking as the ribbon designer.
+''' </summary>
+Public Class ReportDesignerSun
+    Inherits DevExpress.XtraReports.UserDesigner.XRDesignFormEx
+
+    Public Property jeReadOnly As Boolean
+    Public Property jezmena As Boolean
+    Public Property bolizmeny As Boolean
+    Private ReadOnly oAplikaciaWin As AplikaciaWin
+    Private ReadOnly oMemoryParametreRpt As MemoryParametreRpt
+
+    Public Sub New(lAplikaciaWin As AplikaciaWin, lMemoryParametreRpt As MemoryParametreRpt)
+        oAplikaciaWin = lAplikaciaWin
+        oMemoryParametreRpt = lMemoryParametreRpt
+        AddHandler DesignPanel.ReportStateChanged, AddressOf PanelReportStateChanged
+    End Sub
+
+    Public ReadOnly Property panel As DevExpress.XtraReports.UserDesigner.XRDesignPanel
+        Get
+            Return DesignPanel
+        End Get
+    End Property
+
+    Private Sub PanelReportStateChanged(sender As Object, e As EventArgs)
+        If DesignPanel.ReportState = DevExpress.XtraReports.UserDesigner.ReportState.Changed Then
+            jezmena = True
+            bolizmeny = True
+            GetTextOkna()
+        End If
+    End Sub
+
+    Public Sub GetTextOkna()
+        Text = TextOkna(DesignPanel.FileName, jeReadOnly, jezmena)
+    End Sub
+
+    ''' <summary>The designer's title: the layout file, with "*" while changes are unsaved.</summary>
+    Friend Shared Function TextOkna(lSubor As String, lReadOnly As Boolean, lZmena As Boolean) As String
+        Return If(lSubor, "") & If(lZmena, " *", "")
+    End Function
+
+End Class

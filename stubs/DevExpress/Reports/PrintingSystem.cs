@@ -142,8 +142,19 @@ namespace DevExpress.XtraPrinting
     public partial class ReflectorBar : ProgressReflector
     {
         readonly DevExpress.XtraBars.BarEditItem item;
+        readonly System.Windows.Forms.ProgressBar bar;
         public ReflectorBar(DevExpress.XtraBars.BarEditItem item) { this.item = item; }
-        public override int Position { get => base.Position; set { base.Position = value; if (item != null) item.EditValue = value; } }
+        public ReflectorBar(System.Windows.Forms.ProgressBar bar) { this.bar = bar; }
+        public override int Position
+        {
+            get => base.Position;
+            set
+            {
+                base.Position = value;
+                if (item != null) item.EditValue = value;
+                if (bar != null) { bar.Maximum = Math.Max(1, Maximum); bar.Value = Math.Max(0, Math.Min(bar.Maximum, value)); }
+            }
+        }
     }
 
     public interface IPrintControl { PrintingSystemBase PrintingSystem { get; } }
