@@ -66,7 +66,7 @@ namespace DevExpress.XtraPrinting
 
     public enum PrintingSystemCommand
     {
-        None, Find, Open, Save, Print, PrintDirect, PageSetup, EditPageHF, Scale, HandTool, Magnifier, ZoomOut, Zoom, ZoomIn,
+        None, File, Find, Open, Save, Print, PrintDirect, PageSetup, EditPageHF, Scale, HandTool, Magnifier, ZoomOut, Zoom, ZoomIn,
         ShowFirstPage, ShowPrevPage, ShowNextPage, ShowLastPage, MultiplePages, FillBackground, Watermark, ExportFile, SendFile,
         ClosePreview, Customize, DocumentMap, Parameters, Thumbnails, ExportPdf, ExportHtm, ExportMht, ExportRtf, ExportDocx,
         ExportXls, ExportXlsx, ExportCsv, ExportTxt, ExportGraphic, ExportXps, SendPdf, SendMht, SendRtf, SendDocx, SendXls,

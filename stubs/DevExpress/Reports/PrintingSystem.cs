@@ -272,7 +272,7 @@ namespace DevExpress.XtraPrinting
         public void ExportToPdf(string path) => ExportToPdf(path, null);
         public void ExportToPdf(string path, PdfExportOptions options) { using (var fs = File.Create(path)) ExportToPdf(fs, options); }
         public void ExportToPdf(Stream stream) => ExportToPdf(stream, null);
-        public void ExportToPdf(Stream stream, PdfExportOptions options) => Export.PdfWriter.Write(stream, PagesInRange(options?.PageRange), options);
+        public void ExportToPdf(Stream stream, PdfExportOptions options) { options = options ?? ExportOptions.Pdf; Export.PdfWriter.Write(stream, PagesInRange(options.PageRange), options); }
         public void ExportToHtml(string path) => ExportToHtml(path, null);
         public void ExportToHtml(string path, HtmlExportOptions options) => File.WriteAllText(path, Export.HtmlWriter.Write(PagesInRange(options?.PageRange), DocumentName), System.Text.Encoding.UTF8);
         public void ExportToRtf(string path) => ExportToRtf(path, null);

@@ -230,7 +230,11 @@ namespace DevExpress.XtraReports.UI
         public T GetBandByType<T>() where T : Band => this.OfType<T>().FirstOrDefault();
     }
 
-    public partial class XRControlStyleSheet2 { }
+    public partial class ReportPrintOptions
+    {
+        public int DetailCountOnEmptyDataSource { get; set; } = 1;
+        public bool PrintOnEmptyDataSource { get; set; } = true;
+    }
 
     /// <summary>A report: bands over a data source, laid out onto pages by CreateDocument.</summary>
     public partial class XtraReport : Band
@@ -252,7 +256,9 @@ namespace DevExpress.XtraReports.UI
         public string Version { get; set; } = "";
         public string DisplayName { get; set; } = "";
         public string PrinterName { get; set; } = "";
-        public int DetailCountOnEmptyDataSource { get; set; } = 1;
+        public ReportPrintOptions ReportPrintOptions { get; } = new ReportPrintOptions();
+        public int DetailCountOnEmptyDataSource { get => ReportPrintOptions.DetailCountOnEmptyDataSource; set => ReportPrintOptions.DetailCountOnEmptyDataSource = value; }
+        public ExportOptions ExportOptions => PrintingSystem.ExportOptions;
         public bool ShowPrintMarginsWarning { get; set; } = true;
         public bool ShowPrintStatusDialog { get; set; } = true;
         public bool RequestParameters { get; set; } = true;
@@ -317,6 +323,7 @@ namespace DevExpress.XtraReports.UI
 
         public void SaveLayout(string path) { using (var fs = File.Create(path)) SaveLayout(fs); }
         public void SaveLayout(Stream stream) => RepxSerializer.Save(this, stream);
+        public void SaveLayout(string path, bool throwOnError) { try { SaveLayout(path); } catch (Exception) when (!throwOnError) { } }
         public void SaveLayoutToXml(string path) => SaveLayout(path);
         public void SaveLayoutToXml(Stream stream) => SaveLayout(stream);
         public void LoadLayout(string path) { using (var fs = File.OpenRead(path)) LoadLayout(fs); }
