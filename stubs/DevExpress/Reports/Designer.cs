@@ -163,3 +163,16 @@ namespace DevExpress.XtraReports.ReportGeneration
         }
     }
 }
+
+namespace DevExpress.XtraReports.Design
+{
+    /// <summary>Puts a component into a designer's container under a name.</summary>
+    public static partial class DesignToolHelper
+    {
+        public static void AddToContainer(IDesignerHost host, IComponent component, string name)
+        {
+            if (host?.Container == null || component == null) return;
+            host.Container.Add(component, name);
+        }
+    }
+}
