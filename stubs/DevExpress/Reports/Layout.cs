@@ -254,7 +254,7 @@ namespace DevExpress.XtraReports.UI
 
         public static void Save(XtraReport report, Stream stream)
         {
-            var root = new XElement("XtraReportsLayoutSerializer", new XAttribute("Version", report.Version ?? ""), new XAttribute("ControlType", report.GetType().FullName));
+            var root = new XElement("XtraReportsLayoutSerializer", new XAttribute("ControlType", report.GetType().FullName));
             foreach (var p in ReportProps) Put(root, report, p);
             var bands = new XElement("Bands");
             foreach (var b in report.Bands) bands.Add(Control(b));
@@ -326,7 +326,7 @@ namespace DevExpress.XtraReports.UI
         {
             var root = XDocument.Load(stream).Root;
             if (root == null) throw new InvalidDataException("Empty layout.");
-            foreach (var a in root.Attributes()) if (a.Name != "ControlType" && a.Name != "Version") Set(report, a);
+            foreach (var a in root.Attributes()) if (a.Name != "ControlType") Set(report, a);
             var old = report.Bands.ToList();
             report.Bands.Clear();
             foreach (var bx in root.Element("Bands")?.Elements("Item") ?? Enumerable.Empty<XElement>())

@@ -34,7 +34,6 @@ namespace DevExpress.XtraPrinting
         public Color BackColor { get; set; } = Color.Transparent;
         public Color ForeColor { get; set; } = Color.Black;
         public Font Font { get; set; }
-        public BorderSide DefaultBorderSide2 { get; set; }
         internal readonly List<(Brick brick, BrickModifier area)> Drawn = new List<(Brick, BrickModifier)>();
         public Brick DrawBrick(Brick brick) { Drawn.Add((brick, Modifier)); return brick; }
         public Brick DrawBrick(Brick brick, RectangleF rect) { brick.Rect = rect; return DrawBrick(brick); }

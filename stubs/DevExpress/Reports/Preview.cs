@@ -90,7 +90,6 @@ namespace DevExpress.XtraPrinting.Control
                 default: PrintingSystem.ExecCommand(command, args ?? new object[0], this); break;
             }
         }
-        public void ExecCommand2() { }
     }
 }
 

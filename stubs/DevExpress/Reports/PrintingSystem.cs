@@ -119,7 +119,6 @@ namespace DevExpress.XtraPrinting
     public partial class PageList : List<Page>
     {
         public new void Add(Page p) { p.Index = Count; base.Add(p); }
-        public int Capacity2 => Count;
     }
 
     public partial class PrintDocumentEventArgs : EventArgs

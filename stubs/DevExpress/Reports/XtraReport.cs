@@ -24,7 +24,6 @@ namespace DevExpress.XtraReports.UI
     public enum ReportUnit { HundredthsOfAnInch, TenthsOfAMillimeter, Pixels }
     public enum PageBreak { None, BeforeBand, AfterBand, BeforeBandExceptFirstEntry, AfterBandExceptLastEntry }
     public enum MultiColumnMode { None, UseColumnCount, UseColumnWidth }
-    public enum SortingSummaryFunction2 { }
 
     public partial class StylePriority
     {
@@ -130,7 +129,6 @@ namespace DevExpress.XtraReports.UI
         public XRLabel() { }
         public bool AutoWidth { get; set; }
         public object Summary { get; set; }
-        public bool ProcessDuplicates2 { get; set; }
     }
     public partial class XRTableCell : XRLabel
     {
@@ -162,7 +160,6 @@ namespace DevExpress.XtraReports.UI
     {
         public XRTable() { Rows = new XRTableRowCollection(this); }
         public XRTableRowCollection Rows { get; }
-        public void BeginInit2() { }
     }
     public partial class XRPanel : XRControl { }
     public partial class XRPictureBox : XRControl
@@ -200,7 +197,6 @@ namespace DevExpress.XtraReports.UI
         public Band() { HeightF = 100; }
         public bool Expanded { get; set; } = true;
         public PageBreak PageBreak { get; set; }
-        public bool KeepTogether2 { get; set; }
         public bool PrintAtBottom { get; set; }
         public bool RepeatEveryPage { get; set; }
     }
@@ -341,7 +337,6 @@ namespace DevExpress.XtraReports.UI
         public XtraReport Report { get; }
         protected override void EnsureDocument() { if (Report.Pages.Count == 0) Report.CreateDocument(); }
         public bool AutoShowParametersPanel { get; set; }
-        public UserDesigner.XRDesignPanel PreviewForm2 { get; set; }
     }
 }
 
@@ -366,7 +361,7 @@ namespace DevExpress.XtraReports.Parameters
 
 namespace DevExpress.XtraReports.Configuration
 {
-    public partial class UserDesignerOptions { public int FieldListMaxExpandLevelOnSearch { get; set; } = 3; public bool DataBindingsAlwaysUseExpressions2 { get; set; } }
+    public partial class UserDesignerOptions { public int FieldListMaxExpandLevelOnSearch { get; set; } = 3; }
     public partial class Settings
     {
         public static Settings Default { get; } = new Settings();
