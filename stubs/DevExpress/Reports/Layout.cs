@@ -136,11 +136,11 @@ namespace DevExpress.XtraReports.UI
                 Rect = r,
                 Font = font.ToFont(),
                 ForeColor = c.EffectiveForeColor,
-                BackColor = c.BackColor.IsEmpty ? Color.Transparent : c.BackColor,
+                BackColor = !c.BackColor.IsEmpty ? c.BackColor : c.Style != null && !c.Style.BackColor.IsEmpty ? c.Style.BackColor : Color.Transparent,
                 Sides = c.Borders,
                 BorderWidth = c.BorderWidth,
                 BorderColor = c.BorderColor.IsEmpty ? Color.Black : c.BorderColor,
-                Alignment = c.TextAlignment,
+                Alignment = c.TextAlignment == TextAlignment.TopLeft && c.Style?.TextAlignment != null ? c.Style.TextAlignment.Value : c.TextAlignment,
                 WordWrap = c.WordWrap
             };
             if (c is XRPageInfo pi) pageInfos.Add((t, pi, page));
@@ -250,7 +250,7 @@ namespace DevExpress.XtraReports.UI
     public static class RepxSerializer
     {
         static readonly string[] ReportProps = { "Name", "DisplayName", "DataMember", "PageWidth", "PageHeight", "PaperKind", "Landscape", "ReportUnit", "Dpi", "Version", "PrinterName", "FilterString", "Font", "Margins", "ScriptLanguage", "ScriptsSource", "DetailCountOnEmptyDataSource" };
-        static readonly HashSet<string> Skip = new HashSet<string> { "Parent", "RootReport", "Report", "Controls", "DataBindings", "StylePriority", "Site", "Container", "Tag", "BoundsF", "HeightF", "WidthF", "LeftF", "TopF", "Cells", "Rows", "Bands", "DataSource", "Parameters", "PrintingSystem", "Pages", "DataAdapter", "Image", "Symbology", "MultiColumn", "HierarchyPrintOptions", "ScriptReferences", "BinaryData", "Summary" };
+        static readonly HashSet<string> Skip = new HashSet<string> { "Parent", "RootReport", "Report", "Controls", "DataBindings", "StylePriority", "Site", "Container", "Tag", "BoundsF", "HeightF", "WidthF", "LeftF", "TopF", "Cells", "Rows", "Bands", "DataSource", "Parameters", "PrintingSystem", "Pages", "DataAdapter", "Image", "Symbology", "MultiColumn", "HierarchyPrintOptions", "ScriptReferences", "BinaryData", "Summary", "StyleSheet" };
 
         public static void Save(XtraReport report, Stream stream)
         {
@@ -263,6 +263,14 @@ namespace DevExpress.XtraReports.UI
             foreach (var p in report.Parameters)
                 pars.Add(new XElement("Parameter", new XAttribute("Name", p.Name), new XAttribute("Type", p.Type?.FullName ?? "System.String"), new XAttribute("Visible", p.Visible), new XAttribute("Description", p.Description ?? ""), p.Value == null ? null : new XAttribute("Value", Convert.ToString(p.Value, CultureInfo.InvariantCulture))));
             root.Add(pars);
+            var styles = new XElement("StyleSheet");
+            foreach (var st in report.StyleSheet)
+            {
+                var sx = new XElement("Style");
+                foreach (var n in new[] { "Name", "Font", "ForeColor", "BackColor", "BorderColor", "Borders", "BorderWidth", "TextAlignment" }) Put(sx, st, n);
+                styles.Add(sx);
+            }
+            root.Add(styles);
             new XDocument(root).Save(stream);
         }
 
@@ -307,7 +315,7 @@ namespace DevExpress.XtraReports.UI
         {
             var p = o.GetType().GetProperty(a.Name.LocalName);
             if (p == null || !p.CanWrite) return;
-            var t = p.PropertyType; var s = a.Value; var sp = s.Split(';');
+            var t = Nullable.GetUnderlyingType(p.PropertyType) ?? p.PropertyType; var s = a.Value; var sp = s.Split(';');
             float F(int i) => float.Parse(sp[i], CultureInfo.InvariantCulture);
             object v;
             if (t == typeof(DXFont)) v = new DXFont(sp[0], F(1), (DXFontStyle)int.Parse(sp[2]), (DXGraphicsUnit)int.Parse(sp[3]));
@@ -337,6 +345,12 @@ namespace DevExpress.XtraReports.UI
                 band.Controls.Clear(); band.DataBindings.Clear();
                 Fill(band, bx);
                 report.Bands.Add(band);
+            }
+            var styles = root.Element("StyleSheet");
+            if (styles != null)
+            {
+                report.StyleSheet.Clear();
+                foreach (var sx in styles.Elements("Style")) { var st = new XRControlStyle(); foreach (var a in sx.Attributes()) Set(st, a); report.StyleSheet.Add(st); }
             }
             var pars = root.Element("Parameters");
             if (pars != null)

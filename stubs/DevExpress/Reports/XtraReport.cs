@@ -120,8 +120,9 @@ namespace DevExpress.XtraReports.UI
             }
             return null;
         }
-        internal DXFont EffectiveFont => Font ?? Parent?.EffectiveFont;
-        internal Color EffectiveForeColor => !ForeColor.IsEmpty ? ForeColor : Parent?.EffectiveForeColor ?? Color.Black;
+        internal XRControlStyle Style => string.IsNullOrEmpty(StyleName) ? null : RootReport?.StyleSheet[StyleName];
+        internal DXFont EffectiveFont => Font ?? Style?.Font ?? Parent?.EffectiveFont;
+        internal Color EffectiveForeColor => !ForeColor.IsEmpty ? ForeColor : Style != null && !Style.ForeColor.IsEmpty ? Style.ForeColor : Parent?.EffectiveForeColor ?? Color.Black;
     }
 
     public partial class XRLabel : XRControl
@@ -226,6 +227,24 @@ namespace DevExpress.XtraReports.UI
         public T GetBandByType<T>() where T : Band => this.OfType<T>().FirstOrDefault();
     }
 
+    /// <summary>A named set of appearance settings that controls take by StyleName.</summary>
+    public partial class XRControlStyle : Component
+    {
+        public string Name { get; set; } = "";
+        public DXFont Font { get; set; }
+        public Color ForeColor { get; set; } = Color.Empty;
+        public Color BackColor { get; set; } = Color.Empty;
+        public Color BorderColor { get; set; } = Color.Empty;
+        public BorderSide? Borders { get; set; }
+        public float? BorderWidth { get; set; }
+        public PaddingInfo? Padding { get; set; }
+        public TextAlignment? TextAlignment { get; set; }
+    }
+    public partial class XRControlStyleSheet : List<XRControlStyle>
+    {
+        public XRControlStyle this[string name] => this.FirstOrDefault(st => st.Name == name);
+    }
+
     public partial class ReportPrintOptions
     {
         public int DetailCountOnEmptyDataSource { get; set; } = 1;
@@ -233,13 +252,18 @@ namespace DevExpress.XtraReports.UI
     }
 
     /// <summary>A report: bands over a data source, laid out onto pages by CreateDocument.</summary>
-    public partial class XtraReport : Band
+    public partial class XtraReportBase : Band
+    {
+        public object DataSource { get; set; }
+        public string DataMember { get; set; } = "";
+    }
+
+    public partial class XtraReport : XtraReportBase
     {
         PrintingSystemBase ps;
         public XtraReport() { Bands = new BandCollection(this); Font = new DXFont("Arial", 9.75f); HeightF = 0; }
         public BandCollection Bands { get; }
-        public object DataSource { get; set; }
-        public string DataMember { get; set; } = "";
+        public XRControlStyleSheet StyleSheet { get; } = new XRControlStyleSheet();
         public object DataAdapter { get; set; }
         public string FilterString { get; set; } = "";
         public DXMargins Margins { get; set; } = new DXMargins(100, 100, 100, 100);
