@@ -17,12 +17,14 @@ namespace DevExpress.XtraPrinting.Control
     {
         PrintingSystemBase ps;
         float zoom = 1f;
-        public PrintControl() { AutoScroll = true; DoubleBuffered = true; BackColor = Color.Gray; }
+        public PrintControl() { AutoScroll = true; DoubleBuffered = true; BackColor = Color.Gray; Dock = DockStyle.Fill; }
         public PrintingSystemBase PrintingSystem
         {
             get { if (ps == null) PrintingSystem = new XtraPrinting.PrintingSystem(); return ps; }
-            set { if (ps != null) ps.DocumentChanged -= OnDocumentChanged; ps = value; if (ps != null) ps.DocumentChanged += OnDocumentChanged; SelectedPageIndex = 0; UpdateExtent(); }
+            set { if (ps != null) ps.DocumentChanged -= OnDocumentChanged; ps = value; if (ps != null) ps.DocumentChanged += OnDocumentChanged; SelectedPageIndex = 0; UpdateExtent(); DocumentChanged?.Invoke(this, EventArgs.Empty); }
         }
+        /// <summary>Raised when another printing system is shown or its pages change.</summary>
+        public event EventHandler DocumentChanged;
         public string Status { get; set; } = "";
         public int SelectedPageIndex { get; set; }
         public float Zoom { get => zoom; set { zoom = Math.Max(0.1f, Math.Min(5f, value)); UpdateExtent(); ZoomChanged?.Invoke(this, EventArgs.Empty); } }
@@ -33,7 +35,7 @@ namespace DevExpress.XtraPrinting.Control
         public object TooltipFont { get; set; }
         const float gap = 10;
 
-        void OnDocumentChanged(object s, EventArgs e) { if (SelectedPageIndex >= (ps?.Pages.Count ?? 0)) SelectedPageIndex = 0; UpdateExtent(); }
+        void OnDocumentChanged(object s, EventArgs e) { if (SelectedPageIndex >= (ps?.Pages.Count ?? 0)) SelectedPageIndex = 0; UpdateExtent(); DocumentChanged?.Invoke(this, EventArgs.Empty); }
         float Scale100 => zoom * 96f / 100f;
         void UpdateExtent()
         {
@@ -104,7 +106,19 @@ namespace DevExpress.XtraPrinting.Preview
     {
         public PrintBarManager() { ItemClick += (s, e) => (e.Item as IPreviewCommandItem)?.Run(PrintControl); }
         public PrintBarManager(IContainer container) : this() { container?.Add(this); }
-        public PrintControl PrintControl { get; set; }
+        PrintControl printControl;
+        /// <summary>The preview the items act on; they are enabled while it shows a document with pages.</summary>
+        public PrintControl PrintControl
+        {
+            get => printControl;
+            set { if (printControl != null) printControl.DocumentChanged -= UpdateCommands; printControl = value; if (value != null) value.DocumentChanged += UpdateCommands; }
+        }
+        void UpdateCommands(object sender, EventArgs e)
+        {
+            bool any = printControl?.PrintingSystem.Pages.Count > 0;
+            foreach (var item in Items.OfType<BarItem>())
+                if (item is IPreviewCommandItem) item.Enabled = any;
+        }
         public Bar PreviewBar { get; set; }
         public object ImageStream { get; set; }
         public void Initialize(PrintControl pc) { PrintControl = pc; }
