@@ -43,6 +43,8 @@ namespace DevExpress.XtraRichEdit.API.Native
         public void AppendText(string text) => owner.AppendText(text ?? "");
         public void InsertText(int position, string text) { owner.Select(position, 0); owner.SelectedText = text ?? ""; }
         public void Delete(int start, int length) { owner.Select(start, length); owner.SelectedText = ""; }
+        public void LoadDocument(string fileName, DocumentFormat format) => owner.LoadDocument(fileName, format);
+        public void SaveDocument(string fileName, DocumentFormat format) => owner.SaveDocument(fileName, format);
         public void AppendRtfText(string rtf) { owner.Select(owner.TextLength, 0); owner.SelectedRtf = rtf; }
 
         /// <summary>Merges every record of the control's mail-merge data source into the target document, one after another.</summary>

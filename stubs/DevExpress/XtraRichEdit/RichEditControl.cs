@@ -44,7 +44,10 @@ namespace DevExpress.XtraRichEdit
         public DocumentSaveOptions DocumentSaveOptions { get; } = new DocumentSaveOptions();
         public MailMergeOptions MailMerge { get; internal set; } = new MailMergeOptions();
         public FieldOptions Fields { get; } = new FieldOptions();
+        public RulerOptions HorizontalRuler { get; } = new RulerOptions();
+        public RulerOptions VerticalRuler { get; } = new RulerOptions();
     }
+    public partial class RulerOptions { public RichEditRulerVisibility Visibility { get; set; } }
     public partial class RichEditControlOptions : RichEditControlOptionsBase { }
 
     public partial class MergeFieldName
