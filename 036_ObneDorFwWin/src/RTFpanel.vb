@@ -11,7 +11,7 @@ Imports ObneDor.Fw.Data
 Public Class RTFpanel
     Inherits uPanelControls
 
-    Public WithEvents rtPad As System.Windows.Forms.RichTextBox
+    Public WithEvents rtPad As bRichEditControl
     Private WithEvents Lista As System.Windows.Forms.ToolStrip
     Private WithEvents TlacidloTucne As System.Windows.Forms.ToolStripButton
     Private WithEvents TlacidloKurziva As System.Windows.Forms.ToolStripButton
@@ -28,7 +28,7 @@ Public Class RTFpanel
 
     Public Sub New()
         MyBase.New()
-        rtPad = New System.Windows.Forms.RichTextBox With {.Name = "rtPad", .Dock = DockStyle.Fill, .DetectUrls = True}
+        rtPad = New bRichEditControl With {.Name = "rtPad", .Dock = DockStyle.Fill}
         Lista = New System.Windows.Forms.ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden}
         TlacidloTucne = New ToolStripButton("B") With {.Font = New Font(Control.DefaultFont, FontStyle.Bold)}
         TlacidloKurziva = New ToolStripButton("I") With {.Font = New Font(Control.DefaultFont, FontStyle.Italic)}
@@ -53,7 +53,7 @@ Public Class RTFpanel
         If lAplikaciaWin IsNot Nothing Then oAplikaciaWin = lAplikaciaWin
         Zdroj = lZdroj
         rtPad.DataBindings.Clear()
-        If lZdroj IsNot Nothing Then rtPad.DataBindings.Add(New Binding("Rtf", lZdroj, lPropertyName, True, DataSourceUpdateMode.OnValidation, ""))
+        If lZdroj IsNot Nothing Then rtPad.DataBindings.Add(New Binding("RtfText", lZdroj, lPropertyName, True, DataSourceUpdateMode.OnValidation, ""))
     End Sub
 
     Public Overrides Sub AddDataBindings(ByVal MainCollection As Object)
@@ -83,14 +83,14 @@ Public Class RTFpanel
 
     Private Sub NastavText(ByVal hodnota As Object)
         Dim s As String = If(hodnota Is Nothing, "", hodnota.ToString())
-        If s.StartsWith("{\rtf") Then rtPad.Rtf = s Else rtPad.Text = s
+        If s.StartsWith("{\rtf") Then rtPad.RtfText = s Else rtPad.Text = s
         rtPad.Modified = False
     End Sub
 
     Private Sub rtPad_Leave(sender As Object, e As EventArgs) Handles rtPad.Leave
         If rtPad.DataBindings.Count > 0 OrElse Not rtPad.Modified Then Exit Sub
         Dim obj As XPBaseObject = TryCast(Zdroj, XPBaseObject)
-        If obj IsNot Nothing AndAlso Not String.IsNullOrEmpty(PropertyName) Then obj.SetMemberValue(PropertyName, rtPad.Rtf)
+        If obj IsNot Nothing AndAlso Not String.IsNullOrEmpty(PropertyName) Then obj.SetMemberValue(PropertyName, rtPad.RtfText)
         rtPad.Modified = False
     End Sub
 
@@ -142,7 +142,7 @@ Public Class RTFpanel
             Dim s As New tPoznamkaSablona(uow)
             s.Kluc = Kluc
             s.Nazov = Nazov
-            s.Sablona = rtPad.Rtf
+            s.Sablona = rtPad.RtfText
             uow.CommitChanges()
         End Using
     End Sub

@@ -110,7 +110,7 @@ namespace DevExpress.XtraRichEdit
 
         /// <summary>The document as RTF (the unmerged template while merged data is shown).</summary>
         [Bindable(true)]
-        public string RtfText { get => templateRtf ?? Rtf; set { SetContent(() => Rtf = string.IsNullOrEmpty(value) ? EmptyRtf : value); } }
+        public string RtfText { get => templateRtf ?? CurrentRtf; set { SetContent(() => Rtf = string.IsNullOrEmpty(value) ? EmptyRtf : value); } }
         /// <summary>HTML of the document (via the RTF converter); set from HTML keeps its text.</summary>
         [Bindable(true)]
         public string HtmlText
@@ -119,6 +119,29 @@ namespace DevExpress.XtraRichEdit
             set => SetContent(() => Text = HtmlToText(value));
         }
         public string WordMLText { get => RtfText; set => RtfText = value; }
+        /// <summary>The RTF of what is shown. Mono writes characters above U+00FF as \'hhh (three or four hex digits),
+        /// which no reader takes back; they are rewritten as \uN? (chars 80-FF keep their two digits).</summary>
+        public string CurrentRtf => FixTrailingPar(FixWideChars(Rtf), Text);
+        /// <summary>Mono ends every document with \par, which reads back as one more empty line on each load.</summary>
+        static string FixTrailingPar(string rtf, string text)
+        {
+            if (string.IsNullOrEmpty(rtf) || Type.GetType("Mono.Runtime") == null || (text ?? "").EndsWith("\n")) return rtf;
+            return Regex.Replace(rtf, @"\\par\s*\}\s*$", "}\n");
+        }
+        static readonly HashSet<int> wide4 = new HashSet<int> { 0x20AC, 0x2013, 0x2014, 0x2018, 0x2019, 0x201A, 0x201C, 0x201D, 0x201E, 0x2022, 0x2026, 0x2030, 0x2122 };
+        internal static string FixWideChars(string rtf)
+        {
+            if (string.IsNullOrEmpty(rtf) || Type.GetType("Mono.Runtime") == null) return rtf;
+            return Regex.Replace(rtf, @"\\'([1-7][0-9A-Fa-f]{2})([0-9A-Fa-f])?", m =>
+            {
+                if (m.Groups[2].Success)
+                {
+                    int four = Convert.ToInt32(m.Groups[1].Value + m.Groups[2].Value, 16);
+                    if (wide4.Contains(four)) return @"\u" + (short)four + "?";
+                }
+                return @"\u" + Convert.ToInt32(m.Groups[1].Value, 16) + "?" + m.Groups[2].Value;
+            });
+        }
         const string EmptyRtf = @"{\rtf1\ansi\deff0{\fonttbl{\f0 Times New Roman;}}\pard\par}";
 
         void SetContent(Action set)
@@ -260,7 +283,7 @@ namespace DevExpress.XtraRichEdit
             var record = MailMerge.CurrentRecord(MergeDataSource, Options.MailMerge.ActiveRecord);
             if (record == null && !HasOtherMergeValues) return;
             var modified = Modified;
-            var template = templateRtf ?? Rtf;
+            var template = templateRtf ?? CurrentRtf;
             merging = true;
             try { Rtf = MergeRtf(template, record); } finally { merging = false; }
             templateRtf = template;
@@ -301,7 +324,7 @@ namespace DevExpress.XtraRichEdit
     public static partial class MailMerge
     {
         public static string FieldMark(string name) => "\u00ab" + name + "\u00bb";
-        static readonly Regex rtfField = new Regex(@"(?:\\'ab|\u00ab|\\u171 ?\??)\s*([^\\{}\u00bb]+?)\s*(?:\\'bb|\u00bb|\\u187 ?\??)");
+        static readonly Regex rtfField = new Regex(@"(?:\\'ab|\u00ab|\\u171 ?\??)\s*([^\\{}\u00bb]+?)\s*(?:\\'bb|\u00bb|\\u187 ?\??)", RegexOptions.IgnoreCase);
         static readonly Regex fldInst = new Regex(@"\{\\field\s*\{\\\*\\fldinst\s*\{?[^{}]*?MERGEFIELD\s+""?([^""\\{}\s]+)""?[^{}]*\}?\}\s*\{\\fldrslt\s*(\{[^{}]*\}|[^{}])*\}\s*\}");
 
         /// <summary>Replaces each merge field by the value the function gives (a field with no value stays).</summary>
