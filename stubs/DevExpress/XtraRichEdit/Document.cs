@@ -17,6 +17,13 @@ namespace DevExpress.XtraRichEdit.API.Native
     public partial class Document
     {
         readonly RichEditControl owner;
+        readonly RichEditDocumentServer server;   // a document without a control: its content is RTF text
+        internal Document(RichEditDocumentServer server)
+        {
+            this.server = server;
+            ParagraphStyles = new ParagraphStyleCollection();
+            Fields = new FieldCollection(this);
+        }
         public Document(RichEditControl owner)
         {
             this.owner = owner;
@@ -29,9 +36,9 @@ namespace DevExpress.XtraRichEdit.API.Native
         internal RichTextBox Box => owner;
         internal RichEditControl Control => owner;
 
-        public string Text { get => owner.Text; set => owner.Text = value; }
-        public string RtfText { get => owner.RtfText; set => owner.RtfText = value; }
-        public string HtmlText { get => owner.HtmlText; set => owner.HtmlText = value; }
+        public string Text { get => server != null ? server.ShownText : owner.Text; set { if (server != null) server.Text = value; else owner.Text = value; } }
+        public string RtfText { get => server != null ? server.ShownRtf : owner.RtfText; set { if (server != null) server.RtfText = value; else owner.RtfText = value; } }
+        public string HtmlText { get => server != null ? server.ShownHtml : owner.HtmlText; set { if (server != null) server.HtmlText = value; else owner.HtmlText = value; } }
         public CharacterPropertiesBase DefaultCharacterProperties { get; }
         public ParagraphStyleCollection ParagraphStyles { get; }
         public AbstractNumberingListCollection AbstractNumberingLists { get; } = new AbstractNumberingListCollection();
@@ -43,13 +50,22 @@ namespace DevExpress.XtraRichEdit.API.Native
         public void AppendText(string text) => owner.AppendText(text ?? "");
         public void InsertText(int position, string text) { owner.Select(position, 0); owner.SelectedText = text ?? ""; }
         public void Delete(int start, int length) { owner.Select(start, length); owner.SelectedText = ""; }
-        public void LoadDocument(string fileName, DocumentFormat format) => owner.LoadDocument(fileName, format);
-        public void SaveDocument(string fileName, DocumentFormat format) => owner.SaveDocument(fileName, format);
+        public void LoadDocument(string fileName, DocumentFormat format) { if (server != null) server.LoadDocument(fileName, format); else owner.LoadDocument(fileName, format); }
+        public void SaveDocument(string fileName, DocumentFormat format) { if (server != null) server.SaveDocument(fileName, format); else owner.SaveDocument(fileName, format); }
         public void AppendRtfText(string rtf) { owner.Select(owner.TextLength, 0); owner.SelectedRtf = rtf; }
 
         /// <summary>Merges every record of the control's mail-merge data source into the target document, one after another.</summary>
         public void MailMerge(Document target)
         {
+            if (server != null || target.server != null)
+            {
+                var tmpl = server != null ? server.RtfText : owner.RtfText;
+                var src = server != null ? server.Options.MailMerge.DataSource : owner.MergeDataSource;
+                Func<string, object, string> merge = server != null ? (Func<string, object, string>)server.MergeRtf : owner.MergeRtf;
+                var parts = XtraRichEdit.MailMerge.Records(src).Select(r => merge(tmpl, r)).ToList();
+                target.RtfText = RichEditDocumentServer.JoinRtf(parts);
+                return;
+            }
             var template = RtfText;
             var first = true;
             target.owner.Clear();
@@ -230,6 +246,6 @@ namespace DevExpress.XtraRichEdit.API.Native
         readonly Document doc;
         internal FieldCollection(Document d) { doc = d; }
         public int Count => System.Text.RegularExpressions.Regex.Matches(doc.Text ?? "", "\u00ab[^\u00bb]+\u00bb").Count;
-        public void Update() => doc.Control.RefreshMergedView();
+        public void Update() => doc.Control?.RefreshMergedView();
     }
 }

@@ -310,14 +310,7 @@ namespace DevExpress.XtraRichEdit
             return found ? MailMerge.Format(v, Options.Fields.UseCurrentCultureDateTimeFormat) : null;
         });
 
-        static string HtmlToText(string html)
-        {
-            if (string.IsNullOrEmpty(html)) return string.Empty;
-            var s = Regex.Replace(html, @"<(script|style)[^>]*>.*?</\1>", "", RegexOptions.Singleline | RegexOptions.IgnoreCase);
-            s = Regex.Replace(s, @"<br\s*/?>|</p>|</div>|</li>|</tr>|</h\d>", "\n", RegexOptions.IgnoreCase);
-            s = Regex.Replace(s, "<[^>]+>", "");
-            return System.Net.WebUtility.HtmlDecode(s).Trim('\n', '\r');
-        }
+        static string HtmlToText(string html) => RichEditDocumentServer.HtmlToText(html);
     }
 
     /// <summary>How merge fields are written and filled: a field shows as «Name» in the text (in RTF as \'abName\'bb).</summary>
