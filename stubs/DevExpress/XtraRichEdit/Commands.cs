@@ -111,62 +111,44 @@ namespace DevExpress.XtraRichEdit.UI
     {
         readonly RichEditBarController owner;
         public RichEditBarItems(RichEditBarController o) { owner = o; }
-        public new void Add(BarItem i) { if (i is RichEditCommandBarButtonItem c) c.Controller = owner; if (i is RichEditCommandBarCheckItem k) k.Controller = owner; base.Add(i); }
+        public new void Add(BarItem i) { RichEditItems.SetController(i, owner); base.Add(i); }
         public void AddRange(BarItem[] items) { foreach (var i in items) Add(i); }
     }
 
-    /// <summary>A bar button that runs its rich edit command on the controller's control.</summary>
-    public abstract partial class RichEditCommandBarButtonItem : BarButtonItem
+    /// <summary>Which controller each rich edit bar item belongs to; a click runs the item's command on that controller's control.</summary>
+    public static partial class RichEditItems
     {
-        public RichEditBarController Controller { get; set; }
-        public RichEditControl RichEditControl { get; set; }
-        protected abstract RichEditCommandId CommandId { get; }
-        protected RichEditControl Target => RichEditControl ?? Controller?.Control;
-        protected override void OnClick(BarItemLink link)
-        {
-            base.OnClick(link);
-            var c = Target;
-            c?.CreateCommand(CommandId)?.Execute();
-        }
+        static readonly System.Runtime.CompilerServices.ConditionalWeakTable<BarItem, RichEditBarController> controllers = new System.Runtime.CompilerServices.ConditionalWeakTable<BarItem, RichEditBarController>();
+        public static void SetController(BarItem item, RichEditBarController c) { controllers.Remove(item); controllers.Add(item, c); }
+        public static RichEditControl Target(BarItem item) => controllers.TryGetValue(item, out var c) ? c.Control : null;
+        public static void Run(BarItem item, RichEditCommandId id) => Target(item)?.CreateCommand(id)?.Execute();
     }
-    public abstract partial class RichEditCommandBarCheckItem : BarCheckItem
-    {
-        public RichEditBarController Controller { get; set; }
-        public RichEditControl RichEditControl { get; set; }
-        protected abstract RichEditCommandId CommandId { get; }
-        protected RichEditControl Target => RichEditControl ?? Controller?.Control;
-        protected override void OnClick(BarItemLink link)
-        {
-            Target?.CreateCommand(CommandId)?.Execute();
-            base.OnClick(link);
-        }
-    }
-    public partial class FileNewItem : RichEditCommandBarButtonItem { protected override RichEditCommandId CommandId => RichEditCommandId.FileNew; }
-    public partial class FileOpenItem : RichEditCommandBarButtonItem { protected override RichEditCommandId CommandId => RichEditCommandId.FileOpen; }
-    public partial class FileSaveItem : RichEditCommandBarButtonItem { protected override RichEditCommandId CommandId => RichEditCommandId.FileSave; }
-    public partial class FileSaveAsItem : RichEditCommandBarButtonItem { protected override RichEditCommandId CommandId => RichEditCommandId.FileSaveAs; }
-    public partial class UndoItem : RichEditCommandBarButtonItem { protected override RichEditCommandId CommandId => RichEditCommandId.Undo; }
-    public partial class RedoItem : RichEditCommandBarButtonItem { protected override RichEditCommandId CommandId => RichEditCommandId.Redo; }
-    public partial class CutItem : RichEditCommandBarButtonItem { protected override RichEditCommandId CommandId => RichEditCommandId.Cut; }
-    public partial class CopyItem : RichEditCommandBarButtonItem { protected override RichEditCommandId CommandId => RichEditCommandId.Copy; }
-    public partial class PasteItem : RichEditCommandBarButtonItem { protected override RichEditCommandId CommandId => RichEditCommandId.Paste; }
-    public partial class PasteSpecialItem : RichEditCommandBarButtonItem { protected override RichEditCommandId CommandId => RichEditCommandId.PasteSpecial; }
-    public partial class ToggleFontBoldItem : RichEditCommandBarCheckItem { protected override RichEditCommandId CommandId => RichEditCommandId.ToggleFontBold; }
-    public partial class ToggleFontItalicItem : RichEditCommandBarCheckItem { protected override RichEditCommandId CommandId => RichEditCommandId.ToggleFontItalic; }
-    public partial class ToggleFontUnderlineItem : RichEditCommandBarCheckItem { protected override RichEditCommandId CommandId => RichEditCommandId.ToggleFontUnderline; }
-    public partial class InsertPageBreakItem : RichEditCommandBarButtonItem { protected override RichEditCommandId CommandId => RichEditCommandId.InsertPageBreak; }
-    public partial class QuickPrintItem : RichEditCommandBarButtonItem { protected override RichEditCommandId CommandId => RichEditCommandId.QuickPrint; }
-    public partial class PrintItem : RichEditCommandBarButtonItem { protected override RichEditCommandId CommandId => RichEditCommandId.Print; }
-    public partial class PrintPreviewItem : RichEditCommandBarButtonItem { protected override RichEditCommandId CommandId => RichEditCommandId.PrintPreview; }
-    public partial class ToggleViewMergedDataItem : RichEditCommandBarCheckItem { protected override RichEditCommandId CommandId => RichEditCommandId.ToggleViewMergedData; }
-    public partial class ShowAllFieldCodesItem : RichEditCommandBarCheckItem { protected override RichEditCommandId CommandId => RichEditCommandId.ShowAllFieldCodes; }
-    /// <summary>Lists the merge fields the control offers (CustomizeMergeFields); a click on one inserts it at the caret.</summary>
+
+    public partial class FileNewItem : BarButtonItem { protected override void OnClick(BarItemLink link) { base.OnClick(link); RichEditItems.Run(this, RichEditCommandId.FileNew); } }
+    public partial class FileOpenItem : BarButtonItem { protected override void OnClick(BarItemLink link) { base.OnClick(link); RichEditItems.Run(this, RichEditCommandId.FileOpen); } }
+    public partial class FileSaveItem : BarButtonItem { protected override void OnClick(BarItemLink link) { base.OnClick(link); RichEditItems.Run(this, RichEditCommandId.FileSave); } }
+    public partial class FileSaveAsItem : BarButtonItem { protected override void OnClick(BarItemLink link) { base.OnClick(link); RichEditItems.Run(this, RichEditCommandId.FileSaveAs); } }
+    public partial class UndoItem : BarButtonItem { protected override void OnClick(BarItemLink link) { base.OnClick(link); RichEditItems.Run(this, RichEditCommandId.Undo); } }
+    public partial class RedoItem : BarButtonItem { protected override void OnClick(BarItemLink link) { base.OnClick(link); RichEditItems.Run(this, RichEditCommandId.Redo); } }
+    public partial class CutItem : BarButtonItem { protected override void OnClick(BarItemLink link) { base.OnClick(link); RichEditItems.Run(this, RichEditCommandId.Cut); } }
+    public partial class CopyItem : BarButtonItem { protected override void OnClick(BarItemLink link) { base.OnClick(link); RichEditItems.Run(this, RichEditCommandId.Copy); } }
+    public partial class PasteItem : BarButtonItem { protected override void OnClick(BarItemLink link) { base.OnClick(link); RichEditItems.Run(this, RichEditCommandId.Paste); } }
+    public partial class PasteSpecialItem : BarButtonItem { protected override void OnClick(BarItemLink link) { base.OnClick(link); RichEditItems.Run(this, RichEditCommandId.PasteSpecial); } }
+    public partial class InsertPageBreakItem : BarButtonItem { protected override void OnClick(BarItemLink link) { base.OnClick(link); RichEditItems.Run(this, RichEditCommandId.InsertPageBreak); } }
+    public partial class QuickPrintItem : BarButtonItem { protected override void OnClick(BarItemLink link) { base.OnClick(link); RichEditItems.Run(this, RichEditCommandId.QuickPrint); } }
+    public partial class PrintItem : BarButtonItem { protected override void OnClick(BarItemLink link) { base.OnClick(link); RichEditItems.Run(this, RichEditCommandId.Print); } }
+    public partial class PrintPreviewItem : BarButtonItem { protected override void OnClick(BarItemLink link) { base.OnClick(link); RichEditItems.Run(this, RichEditCommandId.PrintPreview); } }
+    public partial class ToggleFontBoldItem : BarCheckItem { protected override void OnClick(BarItemLink link) { RichEditItems.Run(this, RichEditCommandId.ToggleFontBold); base.OnClick(link); } }
+    public partial class ToggleFontItalicItem : BarCheckItem { protected override void OnClick(BarItemLink link) { RichEditItems.Run(this, RichEditCommandId.ToggleFontItalic); base.OnClick(link); } }
+    public partial class ToggleFontUnderlineItem : BarCheckItem { protected override void OnClick(BarItemLink link) { RichEditItems.Run(this, RichEditCommandId.ToggleFontUnderline); base.OnClick(link); } }
+    public partial class ToggleViewMergedDataItem : BarCheckItem { protected override void OnClick(BarItemLink link) { RichEditItems.Run(this, RichEditCommandId.ToggleViewMergedData); base.OnClick(link); } }
+    public partial class ShowAllFieldCodesItem : BarCheckItem { protected override void OnClick(BarItemLink link) { RichEditItems.Run(this, RichEditCommandId.ShowAllFieldCodes); base.OnClick(link); } }
+    /// <summary>Lists the merge fields the control offers (CustomizeMergeFields); InsertField puts one at the caret.</summary>
     public partial class InsertMergeFieldItem : BarSubItem
     {
-        public RichEditBarController Controller { get; set; }
-        public RichEditControl RichEditControl { get; set; }
-        public void InsertField(string name) => (RichEditControl ?? Controller?.Control)?.InsertMergeField(name);
-        public MergeFieldName[] Fields => (RichEditControl ?? Controller?.Control)?.GetMergeFieldNames() ?? new MergeFieldName[0];
+        public RichEditBarController Controller { set => RichEditItems.SetController(this, value); }
+        public void InsertField(string name) => RichEditItems.Target(this)?.InsertMergeField(name);
+        public MergeFieldName[] Fields => RichEditItems.Target(this)?.GetMergeFieldNames() ?? new MergeFieldName[0];
     }
 
     public partial class FileRibbonPage : RibbonPage { }
