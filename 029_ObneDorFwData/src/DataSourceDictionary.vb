@@ -1,7 +1,6 @@
 ''' <summary>
-''' Base of the data source dictionaries of the Snap and dashboard editors (SnapDataSourceDictionary,
-''' DashboardXpoDataHelper): the saved data source definitions that DataSourceList edits and DataSourceSerializer
-''' reads and writes.
+''' Base of the report and dashboard data-source lists (SnapDataSourceDictionary, DashboardXpoDataHelper):
+''' the tables offered to the designer, as stored by DataSourceSerializer and edited in DataSourceList.
 ''' </summary>
 Public Class DataSourceDictionary
     Public oDataSourceItem As DataSourceItem()
