@@ -36,8 +36,8 @@ Partial Public Class RichEditorN
         InitializeComponent()
         AplikaciaWin = lAplikaciaWin
         AplikaciaData = lAplikaciaWin.AplikaciaData
-        Subor = subor
-        Predmet = predmet
+        Me.Subor = subor
+        Me.Predmet = predmet
         lFiSubor = New IO.FileInfo(subor)
         If Not String.IsNullOrEmpty(predmet) Then lFiPredmet = New IO.FileInfo(predmet)
         SuborReadOnly = preddefinovana OrElse (lFiSubor.Exists AndAlso lFiSubor.IsReadOnly)
@@ -61,8 +61,9 @@ Partial Public Class RichEditorN
         SetCommandFactory()
     End Sub
 
-    ''' <summary>Viewer of a finished message: the subject and body texts (RTF or plain) shown read-only.</summary>
-    Public Sub New(ByVal predmetText As String, ByVal teloText As String, ByVal lPozerac As Boolean, ByVal lAjPredmet As Boolean, ByVal lAplikaciaWin As AplikaciaWin)
+    ''' <summary>Viewer of a finished message: the body and subject texts (RTF or plain), in the same order as the
+    ''' template editor takes their files, shown read-only.</summary>
+    Public Sub New(ByVal teloText As String, ByVal predmetText As String, ByVal lPozerac As Boolean, ByVal lAjPredmet As Boolean, ByVal lAplikaciaWin As AplikaciaWin)
         InitializeComponent()
         AplikaciaWin = lAplikaciaWin
         AplikaciaData = lAplikaciaWin.AplikaciaData
