@@ -127,7 +127,7 @@ Public Class RTFpanel
         If rtPad.ReadOnly OrElse DajAplikaciaWin() Is Nothing Then Exit Sub
         Using frm As New RTFpanelSablona(oAplikaciaWin, ParentForm, Kluc)
             If frm.ShowDialog() = DialogResult.OK AndAlso Not String.IsNullOrEmpty(frm.Sablona) Then
-                rtPad.SelectedRtf = frm.Sablona
+                rtPad.SelectedRtf = DevExpress.XtraRichEdit.RichEditControl.FixWideChars(frm.Sablona)
                 rtPad.Modified = True
             End If
         End Using

@@ -129,7 +129,7 @@ namespace DevExpress.XtraRichEdit
             return Regex.Replace(rtf, @"\\par\s*\}\s*$", "}\n");
         }
         static readonly HashSet<int> wide4 = new HashSet<int> { 0x20AC, 0x2013, 0x2014, 0x2018, 0x2019, 0x201A, 0x201C, 0x201D, 0x201E, 0x2022, 0x2026, 0x2030, 0x2122 };
-        internal static string FixWideChars(string rtf)
+        public static string FixWideChars(string rtf)
         {
             if (string.IsNullOrEmpty(rtf) || Type.GetType("Mono.Runtime") == null) return rtf;
             return Regex.Replace(rtf, @"\\'([1-7][0-9A-Fa-f]{2})([0-9A-Fa-f])?", m =>
