@@ -66,6 +66,19 @@ Public Class uPanelSnap
         End Get
     End Property
 
+    ''' <summary>The form and name the layout manager files the layouts under.</summary>
+    Public ReadOnly Property lparenform As Form
+        Get
+            Return Me.ParentForm
+        End Get
+    End Property
+
+    Public ReadOnly Property lpanelName As String
+        Get
+            Return Me.Name
+        End Get
+    End Property
+
     ''' <summary>Preview: the layouts of this grid are offered and the chosen one is loaded and filled.</summary>
     Public Overridable Sub uPanelReportInit(ByVal ZOpisu As Boolean)
         NaplnData()
