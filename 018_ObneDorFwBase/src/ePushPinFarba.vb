@@ -8,4 +8,6 @@ Public Enum ePushPinFarba
     Modra = 3
     Zelena = 4
     Zlta = 5
+    Standard = [Default]
+    Normalna = [Default]
 End Enum

@@ -12,6 +12,17 @@ Partial Public Class uPanelMapaAzure
     Public Property oAplikaciaData As AplikaciaData
     Public Property NazovPracovnehoPrvku As String Implements IPanelRozlozenia.NazovPracovnehoPrvku
     Public Property oAplikaciaWin As AplikaciaWin
+    Public ReadOnly Property BarManager As DevExpress.XtraBars.BarManager Implements IPanelRozlozenia.BarManager
+        Get
+            Return Nothing
+        End Get
+    End Property
+
+    Public ReadOnly Property PrefixUserDir As String Implements IPanelRozlozenia.PrefixUserDir
+        Get
+            Return Nothing
+        End Get
+    End Property
 
 
 #Region " Data "

@@ -22,7 +22,7 @@ Partial Public Class uPanelMapaAzure
         Public Poloha As LocationInformation
         Public PushPin As MapPushpin
     End Class
-    Private Delegate Sub VyhladaneEventHandler(Bod As PrechodovyBod)
+    Public Delegate Sub VyhladaneEventHandler(Bod As PrechodovyBod)
 
     Private Sub Mapa_MapItemDoubleClick(sender As Object, e As MapItemClickEventArgs) Handles Mapa.MapItemDoubleClick
         Dim Bod As MapPushpin

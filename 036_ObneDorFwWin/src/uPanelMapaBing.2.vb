@@ -10,6 +10,39 @@ Partial Public Class uPanelMapaBing
     Implements IPanelRozlozenia
 
 
+#Region "DELEGATI"
+    Public Delegate Sub KlikNaPushPinEventHandler(PushPin As MapPointer)
+    Public Delegate Sub DoubleKlikNaPushPinEventHandler(PushPin As MapPointer)
+    Public Delegate Sub KlikNaRouteEventHandler(Route As MapPolyline)
+    Public Delegate Sub KlikNaSuradniceEventHandler(Poloha As LocationInformation)
+    Public Delegate Sub VyhladatZaciatokEventHandler()
+    Public Delegate Sub VyhladatHotovoEventHandler(Polohy As List(Of LocationInformation))
+    Public Delegate Sub VyhladatRouteZaciatokEventHandler()
+    Public Delegate Sub VyhladatRouteHotovoEventHandler(Polohy As List(Of LocationInformation))
+    Public Delegate Sub VypocitatRouteZaciatokEventHandler()
+    Public Delegate Sub VypocitatRouteHotovoEventHandler(RouteVysledok As BingRouteResult)
+    Public Delegate Sub KlikNaPushPinZmenaPoradiaEventHandler()
+    Public Delegate Sub PushPinZoznamZmenaEventHandler()
+    Public Delegate Sub VybratPushPinEventHandler(PushPin As MapPushpin)
+    Public Delegate Sub VyhladaneEventHandler(Bod As PushPinInformation)
+#End Region
+
+#Region "IPanelRozlozenia"
+    Public Property NazovPracovnehoPrvku As String Implements IPanelRozlozenia.NazovPracovnehoPrvku
+
+    Public ReadOnly Property BarManager As DevExpress.XtraBars.BarManager Implements IPanelRozlozenia.BarManager
+        Get
+            Return Nothing
+        End Get
+    End Property
+
+    Public ReadOnly Property PrefixUserDir As String Implements IPanelRozlozenia.PrefixUserDir
+        Get
+            Return Nothing
+        End Get
+    End Property
+#End Region
+
 #Region "VIRTUAL SUBS"
 
 

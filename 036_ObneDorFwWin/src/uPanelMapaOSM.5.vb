@@ -37,7 +37,7 @@ Partial Public Class uPanelMapaOSM
     Public Delegate Sub KlikNaPushPinZmenaPoradiaEventHandler()
     Public Delegate Sub PushPinZoznamZmenaEventHandler()
     Public Delegate Sub VybratPushPinEventHandler(PushPin As MapPushpin)
-    Private Delegate Sub VyhladaneEventHandler(Bod As MapaBingBase.PrechodovyBod)
+    Public Delegate Sub VyhladaneEventHandler(Bod As MapaBingBase.PrechodovyBod)
 
 #End Region
 
