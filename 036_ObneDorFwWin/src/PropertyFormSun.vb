@@ -74,3 +74,23 @@ Public Class PropertyFormSun
 
 
 End Class
+
+''' <summary>
+''' Adds rows to a property grid that belong to no property of the selected object; each keeps its
+''' own value, starting at the default of its type.
+''' </summary>
+Public Class UnboundRowsHelper
+    Private ReadOnly oGrid As DevExpress.XtraVerticalGrid.PropertyGridControl
+
+    Public Sub New(lGrid As DevExpress.XtraVerticalGrid.PropertyGridControl)
+        oGrid = lGrid
+    End Sub
+
+    Public Function AddUnboundRow(NazovPola As String, Typ As Type) As DevExpress.XtraVerticalGrid.Rows.EditorRow
+        Dim Riadok As New DevExpress.XtraVerticalGrid.Rows.EditorRow(NazovPola)
+        Riadok.Properties.RowType = Typ
+        Riadok.Properties.Value = If(Typ.IsValueType, Activator.CreateInstance(Typ), Nothing)
+        oGrid.Rows.Add(Riadok)
+        Return Riadok
+    End Function
+End Class

@@ -539,3 +539,20 @@ Public Class uPanelKalendar
     End Sub
 
 End Class
+
+''' <summary>
+''' Base of a calendar synchronisation joined to a calendar panel: it keeps the application and the
+''' panel, and SpustiOknoSynchronizacie opens the derived class's synchronisation window.
+''' </summary>
+Public Class GoogleKalendarFw
+    Public ReadOnly AplikaciaWin As AplikaciaWin
+    Public ReadOnly PanelKalendar As uPanelKalendar
+
+    Public Sub New(lAplikaciaWin As AplikaciaWin, lPanelKalendar As uPanelKalendar)
+        AplikaciaWin = lAplikaciaWin
+        PanelKalendar = lPanelKalendar
+    End Sub
+
+    Public Overridable Sub SpustiOknoSynchronizacie()
+    End Sub
+End Class

@@ -184,14 +184,14 @@ namespace DevExpress.XtraVerticalGrid
             {
                 grid.PropertySort = OptionsBehavior.PropertySort == PropertySort.Alphabetical ? System.Windows.Forms.PropertySort.Alphabetical : System.Windows.Forms.PropertySort.CategorizedAlphabetical;
                 grid.SelectedObject = value;
-                if (AutoGenerateRows && value != null && Rows.Count == 0) RetrieveFields();
+                if (AutoGenerateRows && value != null) RetrieveFields();
             }
         }
         public void RetrieveFields()
         {
             if (grid.SelectedObject == null) return;
             foreach (PropertyDescriptor p in TypeDescriptor.GetProperties(grid.SelectedObject))
-                if (p.IsBrowsable) Rows.Add(new EditorRow(p.Name) { Properties = { ReadOnly = p.IsReadOnly, RowType = p.PropertyType } });
+                if (p.IsBrowsable && Rows.GetRowByFieldName(p.Name) == null) Rows.Add(new EditorRow(p.Name) { Properties = { ReadOnly = p.IsReadOnly, RowType = p.PropertyType } });
         }
         public object GetCellValue(BaseRow row, int recordIndex) => grid.SelectedObject == null ? null : TypeDescriptor.GetProperties(grid.SelectedObject).Find(row.Properties.FieldName, true)?.GetValue(grid.SelectedObject);
         public override void Refresh() { grid.Refresh(); base.Refresh(); }
