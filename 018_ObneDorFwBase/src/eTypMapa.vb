@@ -5,4 +5,9 @@ Public Enum eTypMapa
     Cesty = 0
     Satelitna = 1
     Kombinovana = 2
+    Normal = Cesty
+    Satelit = Satelitna
+    SatelitKombinovane = Kombinovana
+    Satelitne = Satelitna
+    Kombinovane = Kombinovana
 End Enum

@@ -4,4 +4,6 @@
 Public Enum eTypVypocetOptimalizacia
     Rychlost = 0
     Dlzka = 1
+    NajRichlejsia = Rychlost
+    NajKratsia = Dlzka
 End Enum
