@@ -106,7 +106,7 @@ Public Class GooglePlacesLookUpEdit2
     ''' </summary>
     Private Function SearchPlacesSync(input As String, sessionToken As String) As List(Of PlacePrediction)
         Dim results As New List(Of PlacePrediction)()
-        Dim url As String = "https://places.googleapis.com/v1/places:autocomplete"
+        Dim url As String = bButtonEditGooglePlaces.AdresaSluzby & "places:autocomplete"
         Dim body As String
         Dim data() As Byte
         Dim request As System.Net.HttpWebRequest
@@ -173,7 +173,7 @@ Public Class GooglePlacesLookUpEdit2
         If String.IsNullOrEmpty(placeId) Then Return Nothing
 
         Try
-            Dim url As String = $"https://places.googleapis.com/v1/places/{placeId}?languageCode=sk"
+            Dim url As String = $"{bButtonEditGooglePlaces.AdresaSluzby}places/{placeId}?languageCode=sk"
             Dim request = CType(System.Net.WebRequest.Create(url), System.Net.HttpWebRequest)
             request.Method = "GET"
             request.ContentType = "application/json"

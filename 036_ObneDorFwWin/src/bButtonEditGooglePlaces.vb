@@ -36,6 +36,8 @@ Imports System.Net
 
     <Browsable(True), Category("Google Places")>
     Public Property ApiKey As String = "YOUR_GOOGLE_PLACES_API_KEY"
+    ''' <summary>Address of the places service (a setting, so a test can point it at a local stand-in).</summary>
+    Public Shared Property AdresaSluzby As String = "https://places.googleapis.com/v1/"
 
 #Disable Warning CC0099 ' Event does not follow EventHandler&lt;T&gt; pattern
     Public Event SearchError As EventHandler(Of System.IO.ErrorEventArgs)
@@ -443,7 +445,7 @@ Imports System.Net
         Dim results As New List(Of PlacePrediction)()
 
         Try
-            Dim url = "https://places.googleapis.com/v1/places:autocomplete"
+            Dim url = AdresaSluzby & "places:autocomplete"
             ' Backslashes are escaped before quotes, so the backslashes added for quotes are not
             ' doubled. For example, a"b becomes a\"b.
             Dim escapedInput = input.Replace("\", "\\").Replace("""", "\""")
@@ -578,7 +580,7 @@ Imports System.Net
         If String.IsNullOrEmpty(placeId) Then Return Nothing
         Try
             ' určíme, čo chceme
-            Dim url = $"https://places.googleapis.com/v1/places/{placeId}?languageCode=sk"
+            Dim url = $"{AdresaSluzby}places/{placeId}?languageCode=sk"
             Dim request As HttpWebRequest = DirectCast(HttpWebRequest.Create(url), HttpWebRequest)
             request.Method = "GET"
             request.ContentType = "application/json"
