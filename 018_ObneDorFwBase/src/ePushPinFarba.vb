@@ -10,4 +10,6 @@ Public Enum ePushPinFarba
     Zlta = 5
     Standard = [Default]
     Normalna = [Default]
+    Bezna = [Default]
+    Oranzova = 6
 End Enum

@@ -787,6 +787,11 @@ Partial Public Class uPanelMapaBing
     Public Property oAplikaciaData As Data.AplikaciaData
     Public Property oAplikaciaWin As AplikaciaWin
 
+    Private Class VyhladaniePolohaPushPin
+        Public Poloha As LocationInformation
+        Public PushPin As MapPushpin
+    End Class
+
     Private Enum ePosun As Integer
         Nedefinovane = 0
         Hore = 1
@@ -1222,12 +1227,12 @@ Partial Public Class uPanelMapaBing
         If Polohy Is Nothing Then Exit Sub
         If Polohy.Count = 0 Then Exit Sub
 
-        Dim Polozka As CheckedListBoxItem
+        Dim Polozka As DevExpress.XtraEditors.Controls.CheckedListBoxItem
         Dim VyhladaniePolohaPushPin As VyhladaniePolohaPushPin
 
         For Each LokVyhladania In Polohy
             VyhladaniePolohaPushPin = New VyhladaniePolohaPushPin With {.Poloha = LokVyhladania, .PushPin = Nothing}
-            Polozka = New CheckedListBoxItem() With {.Value = LokVyhladania.DisplayName, .Tag = VyhladaniePolohaPushPin}
+            Polozka = New DevExpress.XtraEditors.Controls.CheckedListBoxItem() With {.Value = LokVyhladania.DisplayName, .Tag = VyhladaniePolohaPushPin}
             lstVyhladat.Items.Add(Polozka)
         Next
 
@@ -1483,7 +1488,7 @@ Partial Public Class uPanelMapaBing
     End Sub
 
     Private Sub GridViewPrechodoveBody_DoubleClick(sender As Object, e As EventArgs) Handles GridViewPrechodoveBody.DoubleClick
-        Dim _PrechodovyBod = TryCast(GridViewPrechodoveBody.GetRow(GridViewPrechodoveBody.FocusedRowHandle), PrechodovyBod)
+        Dim _PrechodovyBod = TryCast(GridViewPrechodoveBody.GetRow(GridViewPrechodoveBody.FocusedRowHandle), PushPinInformation)
 
         If _PrechodovyBod Is Nothing Then Exit Sub
 

@@ -115,6 +115,23 @@ namespace DevExpress.XtraCharts
     }
     public partial class ValueDataMemberCollection : List<string> { public new void AddRange(IEnumerable<string> s) => base.AddRange(s); }
 
+    public interface ISupportTransparency { byte Transparency { get; set; } }
+    public abstract partial class SeriesViewBase : ChartElement { }
+    public partial class SideBySideBarSeriesView : SeriesViewBase { }
+    public partial class PieSeriesView : SeriesViewBase { }
+    public partial class LineSeriesView : SeriesViewBase { }
+    public partial class PointSeriesView : SeriesViewBase { }
+    public partial class AreaSeriesView : SeriesViewBase, ISupportTransparency { public byte Transparency { get; set; } }
+    public partial class Area3DSeriesView : SeriesViewBase, ISupportTransparency { public byte Transparency { get; set; } }
+    public partial class RadarAreaSeriesView : SeriesViewBase, ISupportTransparency { public byte Transparency { get; set; } }
+    public partial class Bar3DSeriesView : SeriesViewBase, ISupportTransparency { public byte Transparency { get; set; } }
+    public partial class Diagram3D : Diagram
+    {
+        public bool RuntimeRotation { get; set; }
+        public bool RuntimeZooming { get; set; }
+        public bool RuntimeScrolling { get; set; }
+    }
+
     public partial class SeriesBase : ChartElementNamed
     {
         public string ArgumentDataMember { get; set; } = "";
@@ -122,7 +139,21 @@ namespace DevExpress.XtraCharts
         public SeriesLabelBase Label { get; set; } = new SideBySideBarSeriesLabel();
         public ViewType ViewType { get; protected set; } = ViewType.Bar;
         public bool ShowInLegend { get; set; } = true;
-        public void ChangeView(ViewType viewType) { ViewType = viewType; Label = LabelFor(viewType); }
+        public void ChangeView(ViewType viewType) { ViewType = viewType; Label = LabelFor(viewType); View = ViewFor(viewType); ViewChanged?.Invoke(viewType); }
+        internal Action<ViewType> ViewChanged;
+        public SeriesViewBase View { get; private set; } = new SideBySideBarSeriesView();
+        internal static bool Is3D(ViewType v) => v.ToString().Contains("3D") || v == ViewType.ManhattanBar;
+        static SeriesViewBase ViewFor(ViewType v)
+        {
+            var n = v.ToString();
+            if (n.Contains("Area") && n.StartsWith("Radar")) return new RadarAreaSeriesView();
+            if (n.Contains("Area")) return Is3D(v) ? (SeriesViewBase)new Area3DSeriesView() : new AreaSeriesView();
+            if (n.Contains("Bar") && Is3D(v) || v == ViewType.ManhattanBar) return new Bar3DSeriesView();
+            if (n.Contains("Pie") || n.Contains("Doughnut")) return new PieSeriesView();
+            if (n.Contains("Line") || n.Contains("Spline")) return new LineSeriesView();
+            if (n.Contains("Point") || v == ViewType.Bubble) return new PointSeriesView();
+            return new SideBySideBarSeriesView();
+        }
         internal static SeriesLabelBase LabelFor(ViewType v) => v == ViewType.Pie || v == ViewType.Pie3D || v == ViewType.Doughnut || v == ViewType.Doughnut3D ? (SeriesLabelBase)new PieSeriesLabel() : new SideBySideBarSeriesLabel();
     }
     public partial class Series : SeriesBase
@@ -153,7 +184,12 @@ namespace DevExpress.XtraCharts
 
     public partial class ChartControl : Control, ISupportInitialize
     {
-        public ChartControl() { Series = new SeriesCollection(this); DoubleBuffered = true; }
+        public ChartControl()
+        {
+            Series = new SeriesCollection(this); DoubleBuffered = true;
+            // series made from the template follow its view; a 3D view needs a 3D diagram
+            SeriesTemplate.ViewChanged = v => { foreach (var s in Series) s.ChangeView(v); if (SeriesBase.Is3D(v) && !(Diagram is Diagram3D)) Diagram = new Diagram3D(); else if (!SeriesBase.Is3D(v) && Diagram is Diagram3D) Diagram = new XYDiagram(); };
+        }
         public SeriesCollection Series { get; }
         public SeriesBase SeriesTemplate { get; } = new SeriesBase();
         public Series[] SeriesSerializable { get => Series.ToArray(); set { Series.Clear(); if (value != null) Series.AddRange(value); } }

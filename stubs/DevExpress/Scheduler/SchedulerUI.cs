@@ -34,17 +34,13 @@ namespace DevExpress.XtraScheduler.UI
     public partial class GotoTodayItem : SchedulerCommandBarButtonItem { public override void Run() { SchedulerControl.GoToToday(); } }
     public partial class ViewZoomInItem : SchedulerCommandBarButtonItem { }
     public partial class ViewZoomOutItem : SchedulerCommandBarButtonItem { }
-    public partial class EditAppointmentQueryItem : SchedulerCommandBarButtonItem { public override void Run() { if (SchedulerControl.SelectedAppointments.Count > 0) SchedulerControl.ShowEditAppointmentForm(SchedulerControl.SelectedAppointments[0]); } }
     public partial class EditOccurrenceUICommandItem : SchedulerCommandBarButtonItem { public override void Run() { if (SchedulerControl.SelectedAppointments.Count > 0) SchedulerControl.ShowEditAppointmentForm(SchedulerControl.SelectedAppointments[0]); } }
     public partial class EditSeriesUICommandItem : SchedulerCommandBarButtonItem { public override void Run() { if (SchedulerControl.SelectedAppointments.Count > 0) SchedulerControl.ShowEditAppointmentForm(SchedulerControl.SelectedAppointments[0]); } }
-    public partial class DeleteAppointmentsItem : SchedulerCommandBarButtonItem { public override void Run() { SchedulerControl.DeleteSelectedAppointments(); } }
     public partial class DeleteOccurrenceItem : SchedulerCommandBarButtonItem { public override void Run() { SchedulerControl.DeleteSelectedAppointments(); } }
     public partial class DeleteSeriesItem : SchedulerCommandBarButtonItem { public override void Run() { SchedulerControl.DeleteSelectedAppointments(); } }
     public partial class SplitAppointmentItem : SchedulerCommandBarButtonItem { }
     public partial class ChangeAppointmentStatusItem : SchedulerCommandBarButtonItem { }
     public partial class ChangeAppointmentLabelItem : SchedulerCommandBarButtonItem { }
-    public partial class ChangeAppointmentReminderItem : SchedulerCommandBarButtonItem { }
-    public partial class ChangeScaleWidthItem : SchedulerCommandBarButtonItem { }
     public partial class SwitchTimeScalesItem : SchedulerCommandBarButtonItem { }
     public partial class SwitchToDayViewItem : SchedulerCommandBarCheckItem { public override void Run() { SchedulerControl.ActiveViewType = SchedulerViewType.Day; } }
     public partial class SwitchToWorkWeekViewItem : SchedulerCommandBarCheckItem { public override void Run() { SchedulerControl.ActiveViewType = SchedulerViewType.WorkWeek; } }
@@ -63,13 +59,30 @@ namespace DevExpress.XtraScheduler.UI
     public partial class ToggleRecurrenceItem : SchedulerCommandBarCheckItem { }
     public partial class SwitchTimeScalesCaptionItem : SchedulerCommandBarCheckItem { }
     public partial class ChangeSnapToCellsUIItem : SchedulerCommandBarCheckItem { }
+    public abstract partial class SchedulerCommandBarEditItem : BarEditItem, ISchedulerCommandItem
+    {
+        public SchedulerControl SchedulerControl { get; set; }
+        public bool UseCommandCaption { get; set; }
+        public virtual void Run() { }
+    }
+    /// <summary>A menu of further command items (its links); choosing it runs the first of them.</summary>
+    public abstract partial class SchedulerCommandBarSubItem : BarSubItem, ISchedulerCommandItem
+    {
+        public SchedulerControl SchedulerControl { get; set; }
+        public bool UseCommandCaption { get; set; }
+        public virtual void Run() { }
+    }
+    public partial class ChangeScaleWidthItem : SchedulerCommandBarEditItem { }
+    public partial class ChangeAppointmentReminderItem : SchedulerCommandBarEditItem { }
+    public partial class DeleteAppointmentsItem : SchedulerCommandBarSubItem { public override void Run() { SchedulerControl.DeleteSelectedAppointments(); } }
+    public partial class EditAppointmentQueryItem : SchedulerCommandBarSubItem { public override void Run() { if (SchedulerControl.SelectedAppointments.Count > 0) SchedulerControl.ShowEditAppointmentForm(SchedulerControl.SelectedAppointments[0]); } }
     public partial class ViewSelectorItem : SchedulerCommandBarCheckItem { public SchedulerViewType SchedulerViewType { get; set; } public override void Run() { SchedulerControl.ActiveViewType = SchedulerViewType; } }
-    public partial class AppointmentBar : Bar { public AppointmentBar() { } public AppointmentBar(BarManager manager) : base(manager) { } }
-    public partial class GroupByBar : Bar { public GroupByBar() { } public GroupByBar(BarManager manager) : base(manager) { } }
-    public partial class LayoutBar : Bar { public LayoutBar() { } public LayoutBar(BarManager manager) : base(manager) { } }
-    public partial class PrintBar : Bar { public PrintBar() { } public PrintBar(BarManager manager) : base(manager) { } }
-    public partial class TimeScaleBar : Bar { public TimeScaleBar() { } public TimeScaleBar(BarManager manager) : base(manager) { } }
-    public partial class ViewSelectorBar : Bar { public ViewSelectorBar() { } public ViewSelectorBar(BarManager manager) : base(manager) { } }
+    public partial class AppointmentBar : Bar { public AppointmentBar() { } public AppointmentBar(BarManager manager) : base(manager) { } public SchedulerControl Control { get; set; } public new int Offset { get; set; } }
+    public partial class GroupByBar : Bar { public GroupByBar() { } public GroupByBar(BarManager manager) : base(manager) { } public SchedulerControl Control { get; set; } public new int Offset { get; set; } }
+    public partial class LayoutBar : Bar { public LayoutBar() { } public LayoutBar(BarManager manager) : base(manager) { } public SchedulerControl Control { get; set; } public new int Offset { get; set; } }
+    public partial class PrintBar : Bar { public PrintBar() { } public PrintBar(BarManager manager) : base(manager) { } public SchedulerControl Control { get; set; } public new int Offset { get; set; } }
+    public partial class TimeScaleBar : Bar { public TimeScaleBar() { } public TimeScaleBar(BarManager manager) : base(manager) { } public SchedulerControl Control { get; set; } public new int Offset { get; set; } }
+    public partial class ViewSelectorBar : Bar { public ViewSelectorBar() { } public ViewSelectorBar(BarManager manager) : base(manager) { } public SchedulerControl Control { get; set; } public new int Offset { get; set; } }
     /// <summary>Points each of its bar items at its scheduler.</summary>
     public partial class SchedulerBarController : System.ComponentModel.Component, System.ComponentModel.ISupportInitialize
     {

@@ -502,6 +502,26 @@ namespace DevExpress.XtraPivotGrid
         }
         public void BestFit() => view.AutoResizeColumns();
 
+        /// <summary>Writes the pivot table (as shown, with its totals) to an Excel workbook.</summary>
+        public void ExportToXlsx(string fileName)
+        {
+            using (var wb = new ClosedXML.Excel.XLWorkbook())
+            {
+                var t = ToDataTable();
+                var ws = wb.Worksheets.Add("Pivot");
+                for (int c = 0; c < t.Columns.Count; c++) ws.Cell(1, c + 1).Value = t.Columns[c].ColumnName;
+                for (int r = 0; r < t.Rows.Count; r++)
+                    for (int c = 0; c < t.Columns.Count; c++)
+                    {
+                        var v = t.Rows[r][c];
+                        if (v is DBNull || v == null) continue;
+                        if (v is decimal || v is double || v is int || v is long || v is float) ws.Cell(r + 2, c + 1).Value = Convert.ToDouble(v);
+                        else ws.Cell(r + 2, c + 1).Value = Convert.ToString(v);
+                    }
+                wb.SaveAs(fileName);
+            }
+        }
+
         public void ExportToCsv(string fileName)
         {
             var t = ToDataTable();

@@ -133,8 +133,8 @@ namespace DevExpress.XtraMap
     {
         public BingSearchCompletedEventArgs(SearchRequestResult result, Exception error, bool cancelled, object userState) : base(error, cancelled, userState) { RequestResult = result; }
         public SearchRequestResult RequestResult { get; }
-        /// <summary>The places found (an empty list when none).</summary>
-        public List<LocationInformation> Information => RequestResult.SearchResults ?? new List<LocationInformation>();
+        /// <summary>The places found: a List(Of LocationInformation), empty when none.</summary>
+        public object Information => RequestResult.SearchResults ?? new List<LocationInformation>();
     }
     public partial class AzureSearchCompletedEventArgs : BingSearchCompletedEventArgs
     {

@@ -1,0 +1,39 @@
+// Members of existing DevExpress WinForms stand-in classes that the map, pivot, scheduler and property-grid designers set
+// (they keep what is set, or hand on to the member that does the work).
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace DevExpress.XtraBars
+{
+    public partial class LinkPersistInfo
+    {
+        public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string caption, bool beginGroup, bool mostRecentlyUsed, bool visible, int width)
+        { UserDefine = userDefine; Item = item; UserCaption = caption; BeginGroup = beginGroup; Visible = visible; UserWidth = width; }
+    }
+    public partial class BarCheckItem
+    {
+        /// <summary>The checked state as the designer binds it: the same as Checked.</summary>
+        public bool BindableChecked { get => Checked; set => Checked = value; }
+    }
+}
+
+namespace DevExpress.XtraEditors
+{
+    public partial class CheckedListBoxControl { public bool ShowFocusRect { get; set; } = true; }
+    public partial class SeparatorControl { public AutoSizeMode AutoSizeMode { get; set; } }
+    public partial class RepositoryItemSearchControl { public object Client { get; set; } }
+}
+
+namespace DevExpress.Utils.Layout
+{
+    public partial class StackPanel
+    {
+        /// <summary>Makes the control fill the panel across its flow.</summary>
+        public void SetStretched(Control control, bool stretched) { if (control != null && stretched) control.Dock = FlowDirection == FlowDirection.TopDown || FlowDirection == FlowDirection.BottomUp ? DockStyle.Top : DockStyle.Left; }
+    }
+}
+
+namespace DevExpress.XtraLayout
+{
+    public partial class SplitterItem { public bool Inverted { get; set; } }
+}
