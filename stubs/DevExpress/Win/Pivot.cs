@@ -69,7 +69,7 @@ namespace DevExpress.XtraPivotGrid
         public Type DataType { get; set; } = typeof(object);
         public PivotGridFieldOptions Options { get; } = new PivotGridFieldOptions();
         internal PivotGridControl Owner;
-        public int Index => Owner == null ? -1 : Owner.Fields.IndexOf(this);
+        public int Index { get => Owner == null ? -1 : Owner.Fields.IndexOf(this); set { if (Owner == null || value < 0) return; var f = Owner.Fields; f.Remove(this); f.Insert(Math.Min(value, f.Count), this); } }
         public override string ToString() => string.IsNullOrEmpty(Caption) ? FieldName : Caption;
 
         /// <summary>The value of this field in a record, grouped by GroupInterval.</summary>
