@@ -1,5 +1,5 @@
 Partial Class EditMobilnaAplikacia
-    Inherits bPanel.frmEditDetail
+    Inherits _frmEditDetail
 
 
     'NOTE: The following procedure is required by the Windows Form Designer
@@ -46,7 +46,7 @@ Partial Class EditMobilnaAplikacia
         Me.BTextEditServerLan = New ObneDor.Form.bTextEdit()
         Me.BSimpleButtonTestServerWeb = New ObneDor.Form.bSimpleButton()
         Me.BTextEditServerWeb = New ObneDor.Form.bTextEdit()
-        Me.UPanelGridMobilneZariadenia = New bPanel.uPanelGrid()
+        Me.UPanelGridMobilneZariadenia = New uPanelGrid()
         Me.BTextEditRok = New ObneDor.Form.bTextEdit()
         Me.BLookUpEditDruhOs = New ObneDor.Form.bImageComboBoxEdit()
         Me.BCheckEditZakazat = New ObneDor.Form.bCheckEdit()
