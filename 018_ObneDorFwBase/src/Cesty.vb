@@ -41,7 +41,23 @@ Public Class Cesty
 
     ''' <summary> Cesty pre dáta aplikácie (tie ležia pod priečinkom programu). </summary>
     Public Sub New(ByVal pAplikaciaData As Object)
+        _aplikaciaData = pAplikaciaData
     End Sub
+
+    Private ReadOnly _aplikaciaData As Object
+
+    ''' <summary>
+    ''' Priečinok dátových prostredí (ich zoznam, Settings, User): CestaDatoveProstredia z
+    ''' Aplikacia.cfg, ak je zadaná, inak priečinok programu.
+    ''' </summary>
+    Public ReadOnly Property DatoveProstredia As String
+        Get
+            Dim cesta As String = Nothing
+            If _aplikaciaData IsNot Nothing AndAlso _aplikaciaData.AplikaciaCfg IsNot Nothing Then cesta = CStr(_aplikaciaData.AplikaciaCfg.CestaDatoveProstredia)
+            If String.IsNullOrEmpty(cesta) Then Return Adresar
+            Return Retazce.AddBs(cesta)
+        End Get
+    End Property
 
     ''' <summary> Plná cesta k spustenému programu; nastavuje ju štart aplikácie. </summary>
     Public Property Exe As String

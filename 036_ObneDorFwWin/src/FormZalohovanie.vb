@@ -366,7 +366,7 @@ Public Class FormZalohovanie
     ''' </summary>
     Private Function DajCestu() As String
         Dim lCesta As String = Nothing
-        If MaHodnotu(Me.BTextEditNazov.EditValue) Then lCesta = lSunZaloha.CelkomVyslednaCesta
+        If DataSpolFun.MaHodnotu(Me.BTextEditNazov.EditValue) Then lCesta = lSunZaloha.CelkomVyslednaCesta
         If String.IsNullOrEmpty(lCesta) = True Then
             lSunZaloha.DajVyslCestuZalohy()
             Me.BTextEditNazov.EditValue = lSunZaloha.VyslednyDirectory

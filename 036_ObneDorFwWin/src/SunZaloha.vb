@@ -80,12 +80,12 @@ Public Class SunZaloha
         Dim uzivatel As String = oAplikaciaWin.AplikaciaData.AktualneDatoveProstredie.DbUzivatel
 
         Select Case crmdata.SQLType
-            Case Data.eSQLEngineType.Interbase
+            Case Data.eSQLEngineType.MSSQL
                 odkaz = CType(xSession.ConnectionSun, SqlClient.SqlConnection)
                 PodporujeZalohu = False
                 VyslednyZalohovanySubor = VyslednyFile
                 KoncovkaVyslSubor = "bak"
-            Case Data.eSQLEngineType.MsJet
+            Case Data.eSQLEngineType.Access
                 odkaz = xSession.ConnectionSun
             Case Data.eSQLEngineType.MySql
                 odkaz = xSession.ConnectionSun
@@ -122,7 +122,7 @@ Public Class SunZaloha
                 KoncovkaVyslSubor = "fdb"
                 VyslednyZalohovanySubor = VyslednyFile
 
-                If oAplikaciaWin.AplikaciaData.AktualneDatoveProstredie.XpoProvider = Data.eXPOProviders.FirebirdNetProvider Then
+                If oAplikaciaWin.AplikaciaData.AktualneDatoveProstredie.XpoProvider = Data.eXPOProviders.FirebirdEmbed Then
                     zalohovaciExe = ""
 
                     Dim servercopy As String = server
@@ -146,7 +146,7 @@ Public Class SunZaloha
                     ' as the batch line on its own.
                     zalohovaciParam = String.Format("copy ""{0}{1}"" ""{2}""", Base.Retazce.AddBs(servercopy), databazacopy, VyslednyZalohovanySubor)
 
-                ElseIf oAplikaciaWin.AplikaciaData.AktualneDatoveProstredie.XpoProvider = Data.eXPOProviders.FirebirdNetProvider9 Then
+                ElseIf oAplikaciaWin.AplikaciaData.AktualneDatoveProstredie.XpoProvider = Data.eXPOProviders.Firebird Then
 
                     If Not (server.ToUpper() = "LOCALHOST" Or server = "127.0.0.1") Then PodporujeZalohu = False
 
@@ -431,7 +431,7 @@ Public Class SunZaloha
             VyslednyZalohovanyZipSubor = ""
 
             If Not OkDirectory Then Throw New IO.IOException(dovodChyby)
-            Dim sourcePath = Fw.Data.SQLiteConnectionProviderSun.CestaDatabazovehoSuboru(luow.DataLayer.ConnectionSun)
+            Dim sourcePath = Fw.Data.SQLiteConnectionProviderSun.CestaDatabazovehoSuboru(luow.DataLayerSun.ConnectionSun)
             If String.IsNullOrEmpty(sourcePath) Then Throw New IO.IOException("Otvorená databáza SQLite nemá zdrojový súbor.")
             Dim targetPath = VyslednyZalohovanySubor
             If ukazaciRetazec Then
@@ -442,14 +442,14 @@ Public Class SunZaloha
                                 Fw.Data.SQLiteConnectionProviderSun.KopirujDatabazu(sourcePath, targetPath)
                                 Return True
                             End Function)
-        ElseIf crmdata.SQLType = Data.eSQLEngineType.Interbase Then
+        ElseIf crmdata.SQLType = Data.eSQLEngineType.MSSQL Then
             ' This branch runs synchronously and returns only after the backup statement has
             ' finished.
-            Dim sqlc As New System.Data.SqlClient.SqlConnection(luow.DataLayer.ConnectionSun.ConnectionString)
+            Dim sqlc As New System.Data.SqlClient.SqlConnection(luow.DataLayerSun.ConnectionSun.ConnectionString)
             sqlc.Open()
             Dim sqlz As String = "backup database @databaza to disk=@subor"
             Dim SqlCommand As New System.Data.SqlClient.SqlCommand(sqlz, sqlc)
-            SqlCommand.Parameters.AddWithValue("@databaza", luow.DataLayer.ConnectionSun.Database)
+            SqlCommand.Parameters.AddWithValue("@databaza", luow.DataLayerSun.ConnectionSun.Database)
             SqlCommand.Parameters.AddWithValue("@subor", VyslednyFile)
             SqlCommand.ExecuteNonQuery()
             Return Task.FromResult(False)
@@ -580,7 +580,7 @@ Public Class SunZaloha
 
         ' Firebird keeps the database's own file name. SQLite uses the .db extension.
         Select Case crmdata.SQLType
-            Case Fw.Data.eSQLEngineType.Interbase
+            Case Fw.Data.eSQLEngineType.MSSQL
 
             Case Fw.Data.eSQLEngineType.SQLite
                 KoncovkaVyslSubor = "db"

@@ -285,6 +285,7 @@ namespace DevExpress.Compression
         public void AddFile(string fileName, string pathInArchive) => items.Add(new ZipItem { Name = ((pathInArchive ?? "").Trim('/', '\\') + "/" + Path.GetFileName(fileName)).TrimStart('/'), Source = fileName });
         public void Save(string fileName)
         {
+            if (SaveSun(fileName)) return;
             if (File.Exists(fileName)) File.Delete(fileName);
             using (var z = System.IO.Compression.ZipFile.Open(fileName, ZipArchiveMode.Create))
                 foreach (var i in items) z.CreateEntryFromFile(i.Source, i.Name);
