@@ -24,4 +24,17 @@ Public Enum eTypVyberu
 
     ' The name part 036 (ObneDor.Fw.Win) uses for the records marked with 'X'.
     Oznacene = 1
+    ' Names the record-choice forms of 036 (FormVyberZGridu, FormVyberZGridu2, FormVyberZGriduPoznamka)
+    ' use: the 'V' choice (shown as a number range), all records, a custom choice, and 'X'.
+    nieco = 2
+    all = 6
+    urcite = 5
+    Aktualne = 2
+    Vsetky = 6
+    Od_Do = 5
+    Iba_aktualneGridFiltr = 1
+    JednoDoklad = 2
+    VsetkyDoklady = 6
+    Filter = 5
+    Aktualny = 1
 End Enum

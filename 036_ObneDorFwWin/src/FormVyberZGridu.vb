@@ -42,7 +42,7 @@ Public Class FormVyberZGridu
         ' other flags say.
         If pouziIbaAktualne Then
             odstran.Clear()
-            odstran.AddRange({Data.eTypVyberu.nieco, Data.eTypVyberu.all, Data.eTypVyberu.urcite, Data.eTypVyberu.aktualne})
+            odstran.AddRange({Data.eTypVyberu.nieco, Data.eTypVyberu.all, Data.eTypVyberu.urcite, Data.eTypVyberu.Oznacene})
         End If
         BLookUpEditTypVyberu.OdstranItem(odstran.ToArray)
         BLookUpEditTypVyberu.EditValue = defaultVolba
