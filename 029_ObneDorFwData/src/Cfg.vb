@@ -18,6 +18,10 @@ Public Class Cfg
     Public Property EswWebServiceUrl As String = String.Empty
     ''' <summary>Address the heartbeat sends toward to learn this computer's own address; empty keeps the built-in one.</summary>
     Public Property HeartBeatAdresaPreIP As String = String.Empty
+    ''' <summary>Log in without the login dialog (the data environment's remembered user).</summary>
+    Public Property AutoLogin As Boolean = False
+    ''' <summary>Name of the data environment to open; empty offers the list.</summary>
+    Public Property DatoveProstrediaNazov As String = String.Empty
 
     Public Sub Dispose() Implements IDisposable.Dispose
     End Sub

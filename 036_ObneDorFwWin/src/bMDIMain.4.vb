@@ -193,10 +193,10 @@ Partial Public Class bMDIMain : Inherits bXtraForm
     Public Overridable Sub SuspendTimers()
     End Sub
 #Region "Sysytemové hodnoty"
-    Dim oTaskbarAssistant As New DevExpress.Utils.Taskbar.TaskbarAssistant()
+    Friend oTaskbarAssistant As New DevExpress.Utils.Taskbar.TaskbarAssistant()
     Public Property lListenForm As bXtraForm = Nothing
     ' (declared in bMDIMain.3.vb as the tree list) Public Property TreeMdiList As MenuStrip = Nothing
-    Public Property BNavBarControl1 As DevExpress.XtraNavBar.NavBarControl = Nothing
+    ' (declared in bMDIMain.3.vb as the nav bar) Public Property BNavBarControl1 As DevExpress.XtraNavBar.NavBarControl = Nothing
     Public Property ShowProgressForm As Boolean = False
     Public Property Problem As Boolean = False
     Public Property MenuText As String = ""

@@ -103,10 +103,12 @@ Partial Public Class bMDIMain : Inherits bXtraForm
                 lrozlozenie = ""
             ElseIf Okno IsNot Nothing AndAlso String.IsNullOrEmpty(Okno.ParentGroup) = True Then
 
-                If Okno.FormType Is GetType(uctlParentPerson) _
-                                     OrElse Okno.FormType Is GetType(uctlParentPersonTo05_2021) Then
-                    If LastClickedBar.ContainsKey(PersonFormPanel.PanelPersonName) Then
-                        lrozlozenie = LastClickedBar(PersonFormPanel.PanelPersonName)
+                ' The person forms and their panel belong to a part built on this one: reached by name.
+                If Okno.FormType.Name = "uctlParentPerson" _
+                                     OrElse Okno.FormType.Name = "uctlParentPersonTo05_2021" Then
+                    Dim PanelPersonName As String = CStr(CompilerServices.NewLateBinding.LateGet(Nothing, Okno.FormType.Assembly.GetTypes().First(Function(t) t.Name = "PersonFormPanel"), "PanelPersonName", Nothing, Nothing, Nothing, Nothing))
+                    If LastClickedBar.ContainsKey(PanelPersonName) Then
+                        lrozlozenie = LastClickedBar(PanelPersonName)
                         lrozlozenie = lrozlozenie.Replace(My.Resources._Spoločné, "")
                     End If
                 End If
