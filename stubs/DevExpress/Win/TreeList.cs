@@ -18,7 +18,7 @@ namespace DevExpress.XtraTreeList
     public enum FilterMode { Default, Standard, Smart, Extended, ParentBranch, EntireBranch, Matches }
     public enum ScrollVisibility { Auto, Never, Always }
     public enum DefaultNodeCheckBoxStyle { Default, Check, Radio }
-    public enum HitInfoType { None, Cell, Button, Column, ColumnEdge, Indent, StateImage, SelectImage, Row, RowIndicator, Empty, NodeCheckBox }
+    public enum HitInfoType { None, Cell, Button, Column, ColumnEdge, Indent, StateImage, SelectImage, Row, RowIndicator, Empty, NodeCheckBox, ExpandButton }
     public enum TreeLineStyle { None, Solid, Dark, Percent50, Light, Large, Wide }
     public partial class TreeListAppearanceCollection : BaseAppearanceCollection
     {

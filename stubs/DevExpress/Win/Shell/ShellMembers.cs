@@ -1,0 +1,126 @@
+// Stands in for members of DevExpress WinForms controls that the window framework's shell (main MDI window,
+// menus, login, users and rights screens) calls: menu managers, merged menus, navigation bar links,
+// tabbed-document footers, popup hiding and editor context images. Looks keep what is set.
+using System;
+using System.Collections.Generic;
+using System.Drawing;
+using System.Linq;
+using System.Windows.Forms;
+
+namespace DevExpress.XtraEditors
+{
+    public partial class BaseEdit { public object MenuManager { get; set; } }
+    public partial class ProgressBarControl { public IStyleController StyleController { get; set; } }
+    public partial class CheckedListBoxControl { public string CheckMember { get; set; } }
+    public enum PopupAnimation { Default, None, Fade, Slide, SystemDefault }
+    public static partial class WindowsFormsSettings
+    {
+        public static Utils.DefaultBoolean AllowHoverAnimation { get; set; } = Utils.DefaultBoolean.Default;
+        public static PopupAnimation PopupAnimation { get; set; } = PopupAnimation.Default;
+    }
+}
+namespace DevExpress.XtraEditors.Repository
+{
+    public partial class RepositoryItemTextEdit { public Image ContextImage { get; set; } }
+}
+namespace DevExpress.XtraEditors.ViewInfo
+{
+    public partial class TextEditViewInfo { public Image ContextImage { get; set; } }
+}
+namespace DevExpress.XtraGrid
+{
+    public partial class GridControlNavigator
+    {
+        public Utils.DefaultBoolean AllowHtmlTextInToolTip { get; set; }
+        public Utils.ToolTipIconType ToolTipIconType { get; set; }
+    }
+}
+namespace DevExpress.XtraGrid.Columns
+{
+    public partial class GridColumnSortInfoCollection { public void ClearSorting() => Clear(); }
+}
+namespace DevExpress.XtraBars
+{
+    public partial class BarItem { public BarItemEventFireMode ItemClickFireMode { get; set; } }
+    public partial class Bar
+    {
+        /// <summary>Takes back what merging brought in: the links to items of other bar managers.</summary>
+        public void UnMerge()
+        {
+            foreach (var l in ItemLinks.Where(l => l.Item.Manager != null && Manager != null && l.Item.Manager != Manager).ToList()) ItemLinks.Remove(l);
+        }
+    }
+}
+namespace DevExpress.XtraBars.Docking2010.Views
+{
+    public partial class BaseDocument { public string Footer { get; set; } }
+    public partial class BaseViewController
+    {
+        public BaseView View => view;
+        /// <summary>Documents never float here, so all are docked already.</summary>
+        public void DockAll() { }
+        /// <summary>Moves the document to the given position in the view's tab order.</summary>
+        public bool Move(BaseDocument d, int position)
+        {
+            if (d == null || !view.Documents.Remove(d)) return false;
+            view.Documents.Insert(Math.Max(0, Math.Min(position, view.Documents.Count)), d);
+            return true;
+        }
+    }
+}
+namespace DevExpress.XtraBars.Docking2010.Views.Tabbed
+{
+    public partial class TabbedView { public BaseDocument ActiveFloatDocument => null; }
+}
+namespace DevExpress.Utils.Menu
+{
+    public partial class DXPopupMenu
+    {
+        internal ContextMenuStrip shown;
+        public void HidePopup() { shown?.Close(); shown = null; }
+        public void Show(Control owner, Point location) { shown = ToContextMenuStrip(); shown.Show(owner, location); }
+    }
+}
+namespace DevExpress.Utils
+{
+    public partial class ImageCollection { public void Clear() => Images.Clear(); }
+}
+namespace DevExpress.XtraTreeList
+{
+    public partial class TreeList { public XtraEditors.Controls.BorderStyles BorderStyle { get; set; } }
+}
+namespace DevExpress.XtraNavBar
+{
+    public partial class NavBarHitInfo { public bool InGroupButton { get; set; } }
+    public partial class NavBarItem
+    {
+        /// <summary>The links that show this item in the nav bar's groups.</summary>
+        public List<NavBarItemLink> Links => NavBar == null ? new List<NavBarItemLink>() : NavBar.Groups.SelectMany(g => g.ItemLinks).Where(l => l.Item == this).ToList();
+    }
+    public partial class NavLinkCollection
+    {
+        public void Move(int from, int to)
+        {
+            if (from < 0 || from >= Count) return;
+            var l = this[from]; RemoveAt(from); Insert(Math.Max(0, Math.Min(to, Count)), l);
+            owner?.NavBar?.Rebuild();
+        }
+    }
+    public partial class NavBarControl
+    {
+        public event EventHandler NavPaneStateChanged;
+        internal void RaiseNavPaneStateChanged() => NavPaneStateChanged?.Invoke(this, EventArgs.Empty);
+    }
+}
+namespace DevExpress.Xpo.Metadata
+{
+    public sealed partial class ReflectionClassInfo { public static bool SuppressSuspiciousMemberInheritanceCheck { get; set; } }
+}
+namespace DevExpress.Data.Helpers
+{
+    public static partial class ServerModeCore
+    {
+        /// <summary>Server-mode filters compare text without regard to case for every source.</summary>
+        public static bool DefaultForceCaseInsensitiveForAnySource { get; set; }
+    }
+}
