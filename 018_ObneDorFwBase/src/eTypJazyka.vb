@@ -15,5 +15,7 @@ Public Enum eTypJazyka
     Slovensky = SK
     Anglicky = EN
     Nedefinované = XX
+    ' The name part 036 (ObneDor.Fw.Win) uses for no language chosen.
+    Nic = XX
     Ostatny = 6
 End Enum

@@ -11,4 +11,12 @@ Public Enum EcoSpustit
     LenNaplnanieOpravneni = 3
     LenCiselnikoveData = 4
     LenNacitanieAktaulOpravnenia = 5
+    ' Names part 036 (ObneDor.Fw.Win) passes: the start, a full conversion, the setup of a new user and
+    ' the run without dialogs convert everything; code lists alone; nothing at all.
+    Startovacieparametre = 0
+    Konverzia = 0
+    Setup = 0
+    bezdialogusub = 0
+    KonverziaCiselnikov = 4
+    Nespustit = -1
 End Enum

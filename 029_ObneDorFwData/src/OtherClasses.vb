@@ -30,4 +30,7 @@ End Enum
 Public Enum eTypSlova
     Jednotné = 0
     Množné = 1
+    ' The same without diacritics, as part 036 writes them.
+    Jednotne = 0
+    Mnozne = 1
 End Enum

@@ -6,4 +6,6 @@ Public Enum eDruhPravidla
     Validačné = 1
     Delete = 2
     Commit = 3
+    ' The name part 036 uses for the rules of required values (validation).
+    Povinnost = 1
 End Enum

@@ -8,4 +8,8 @@ Public Enum eIsAdmin
     ''' numeric comparison.
     ''' </summary>
     Správca = 50
+    ' Names part 036 uses: administrator (the current user has the rights), a plain user.
+    Admin = 10
+    Mam = 10
+    No = 1
 End Enum

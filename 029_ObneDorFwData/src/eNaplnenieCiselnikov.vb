@@ -12,4 +12,10 @@ Public Enum eNaplnenieCiselnikov
     ' Members part 036 (ObneDor.Fw.Win) passes: no filling at all, and filling everything on a first start.
     Ziadne = -1
     InicializujVsetko = 3
+    ' Further names part 036 passes: nothing to fill, everything, only new lists, the reverse yearly copy.
+    Nenaplnit = -1
+    nikdy = -1
+    Vsetko = 3
+    AlebaNove = 1
+    ReverznaRocna = 2
 End Enum

@@ -19,6 +19,9 @@ Public Enum eOpravnenieAgendaUzivatel
     CelejSkupiny = 4
     <DescriptionEN("None")>
     Žiadne = 3
+    ' Names part 036 uses: none, and not defined.
+    Zadne = 3
+    NedefinovaneUI = -1
 End Enum
 
 ''' <summary>
@@ -33,4 +36,6 @@ Public Enum eOpravnenieAgendaUzivatelPZ
     Povolené = 1
     <DescriptionEN("Denied")>
     Zakázané = 2
+    ' The name part 036 uses for no right given (kept out of bulk changes).
+    Zadne = -1
 End Enum

@@ -14,4 +14,6 @@ Public Enum ePruhNadpis
     <System.ComponentModel.Description("Zobrazovať (farebne odlíšený po agendách)")>
     <DescriptionEN("Visible (color-coded agendas)")>
     ZobrazovaťFarbyPoAgendách = 3
+    ' The name part 036 uses for the plain (one-colour) title bar.
+    Standardny = 1
 End Enum

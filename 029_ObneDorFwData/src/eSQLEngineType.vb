@@ -17,4 +17,8 @@ Public Enum eSQLEngineType
     ' Names part 036 (ObneDor.Fw.Win) uses for an engine not yet given: the same value as Other.
     Nezadany = 0
     UNDEFINED = 0
+    ' Names part 036 uses: Microsoft SQL Server and its compact edition; LocalDB is never detected here.
+    SQLServer = 2
+    SQLServerCE = 1
+    MSSQLlocalDB = 10
 End Enum

@@ -6,4 +6,6 @@ Public Enum eStatusUzivatela
     Interný = 1
     <DescriptionEN("External")>
     Externý = 2
+    ' The maker's own administrator account, as part 036 names it.
+    Admin = 3
 End Enum

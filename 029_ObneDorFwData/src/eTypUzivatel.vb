@@ -25,4 +25,19 @@ Public Enum eTypUzivatel
     UzivatelSkupinaUroven3 = 23
     AdminUroven3 = 33
     UzivatelUroven3 = 43
+    ' Names part 036 (ObneDor.Fw.Win) uses: the administrators' group, the main-menu entry, and the kinds
+    ' of groups for employees and outside users (mobile, client zone, web agenda, REST service) with
+    ' their hints to set those groups up.
+    admin = 1
+    Administrator = 1
+    PreHlavnyMenu = 0
+    zamestnanec = 50
+    pouzivatelMobilnejAplikacie = 51
+    pouzivatelKlientskejZoneIS = 52
+    pouzivatelAplikacieWebAgenda = 53
+    pouzivatelRestovejSluzbyIS = 54
+    NastavteUzivatelskeSkupinyPrePristupKSkupinamMobilAplikacie = 61
+    NastavteUzivatelskeSkupinyPrePristupKSkupinamWebuClientZone = 62
+    NastavteUzivatelskeSkupinyPrePristupKSkupinamWebuAgendaIS = 63
+    NastavteUzivatelskeSkupinyPrePristupKSkupinamWebuServiceClient = 64
 End Enum

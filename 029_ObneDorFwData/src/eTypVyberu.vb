@@ -24,4 +24,9 @@ Public Enum eTypVyberu
 
     ' The name part 036 (ObneDor.Fw.Win) uses for the records marked with 'X'.
     Oznacene = 1
+    ' Names part 036 uses in its record-selection dialog.
+    Aktualne_vybrany_riadok = 0
+    Vybrane_riadky_dataTAG_X = 1
+    Vybrane_riadky_dataTAG_V = 2
+    Všetky = 6
 End Enum

@@ -12,4 +12,16 @@ Public Enum eXPOProviders
     FirebirdEmbed = 8
     Firebird = 9
     SQLite = 10
+    ' Names part 036 (ObneDor.Fw.Win) uses for the same providers; VFP and ODBC have no provider here.
+    Access = 1
+    Access2007 = 1
+    OleDb = 1
+    MSSqlServer = 4
+    MSSQL2008CE = 5
+    SqlClientCE = 5
+    FirebirdEmbedded = 8
+    FireBirdSql = 9
+    FirebirdServer = 9
+    VfpOleDb = 11
+    Odbc = 12
 End Enum

@@ -8,4 +8,10 @@ Public Enum enumTypMenuZaznam
     BI_Dash
     BI_Report
     BI_Excel
+    ' Names part 036 (ObneDor.Fw.Win) uses for the same kinds of menu records.
+    Ankety = BI_ExcelPivot
+    Analyza = BI_Pivot
+    Dashboard = BI_Dash
+    Report = BI_Report
+    excel = BI_Excel
 End Enum
