@@ -75,4 +75,18 @@ Public Class AplikaciaBase
         Dispose(True)
         GC.SuppressFinalize(Me)
     End Sub
+    ''' <summary>Switches the thread's culture to the language chosen (XX keeps the one in effect).</summary>
+    Public Shared Sub ZapniCultureInfo(akyJazyk As eTypJazyka)
+        Dim kultura As String
+        Select Case akyJazyk
+            Case eTypJazyka.SK : kultura = "sk-SK"
+            Case eTypJazyka.EN : kultura = "en-US"
+            Case eTypJazyka.CZ : kultura = "cs-CZ"
+            Case eTypJazyka.RU : kultura = "ru-RU"
+            Case eTypJazyka.DE : kultura = "de-DE"
+            Case Else : Return
+        End Select
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(kultura)
+        Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo(kultura)
+    End Sub
 End Class

@@ -113,4 +113,33 @@ Public Module Subory
         Next
     End Sub
 
+    ''' <summary>Deletes a folder with everything in it; a missing folder is left as it is.</summary>
+    Public Sub AdresarVymazat(ByVal cesta As String)
+        If Directory.Exists(cesta) Then Directory.Delete(cesta, True)
+    End Sub
+
+    ''' <summary>Deletes what a folder holds (files and subfolders) and keeps the folder; items in use are skipped.</summary>
+    Public Sub AdresarVymazatLenObsah(ByVal cesta As String)
+        If Not Directory.Exists(cesta) Then Return
+        For Each subor In Directory.GetFiles(cesta)
+            Try
+                File.Delete(subor)
+            Catch ex As IOException
+            Catch ex As UnauthorizedAccessException
+            End Try
+        Next
+        For Each adresar In Directory.GetDirectories(cesta)
+            Try
+                Directory.Delete(adresar, True)
+            Catch ex As IOException
+            Catch ex As UnauthorizedAccessException
+            End Try
+        Next
+    End Sub
+
+    ''' <summary>The program file's version and its build time (last write), for the About box.</summary>
+    Public Function ProgramVerziaDatumCas(ByVal cesta As String) As String
+        Dim verzia = FileVersionInfo.GetVersionInfo(cesta).FileVersion
+        Return String.Format("{0} {1:dd.MM.yyyy HH:mm}", verzia, File.GetLastWriteTime(cesta))
+    End Function
 End Module

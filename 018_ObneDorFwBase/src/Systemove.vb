@@ -180,4 +180,42 @@ Public Module Systemove
         Return (pFarba.R * 299 + pFarba.G * 587 + pFarba.B * 114) / 1000 < 128
     End Function
 
+    ''' <summary>True when the folder exists; otherwise chyba says why.</summary>
+    Public Function TestDirectory(ByVal cesta As String, ByRef chyba As String) As Boolean
+        chyba = ""
+        If String.IsNullOrEmpty(cesta) OrElse Not Directory.Exists(cesta) Then
+            chyba = String.Format("Adresár {0} neexistuje alebo nie je dostupný.", cesta)
+            Return False
+        End If
+        Return True
+    End Function
+
+    ''' <summary>Pings the server; vysledok holds the reply status or the error.</summary>
+    Public Function TestPing(ByVal server As String, ByRef vysledok As String, ByVal timeoutMs As Integer) As Boolean
+        Try
+            Using ping As New Net.NetworkInformation.Ping()
+                Dim odpoved = ping.Send(server, timeoutMs)
+                vysledok = odpoved.Status.ToString()
+                Return odpoved.Status = Net.NetworkInformation.IPStatus.Success
+            End Using
+        Catch ex As Exception
+            vysledok = ex.Message
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>Brings the already running program's window (found by its title) to the front.</summary>
+    Public Sub PrepniAplikaciu(ByVal nazovOkna As String)
+        Try
+            Microsoft.VisualBasic.Interaction.AppActivate(nazovOkna)
+        Catch ex As ArgumentException
+            ' No window has that title.
+        End Try
+    End Sub
+
+    ''' <summary>This computer's first IPv4 address other than loopback; empty when it has none.</summary>
+    Public Function DajMojuIPv4() As String
+        Dim adresa = Net.Dns.GetHostAddresses(Net.Dns.GetHostName()).FirstOrDefault(Function(a) a.AddressFamily = Net.Sockets.AddressFamily.InterNetwork AndAlso Not Net.IPAddress.IsLoopback(a))
+        Return If(adresa?.ToString(), "")
+    End Function
 End Module
