@@ -124,3 +124,65 @@ namespace DevExpress.Data.Helpers
         public static bool DefaultForceCaseInsensitiveForAnySource { get; set; }
     }
 }
+namespace DevExpress.LookAndFeel
+{
+    /// <summary>The style in effect, numbered as LookAndFeelStyle so the two compare.</summary>
+    public enum ActiveLookAndFeelStyle { Flat, UltraFlat, Style3D, Office2003, Skin, WindowsXP }
+}
+namespace DevExpress.Skins
+{
+    public enum SkinCategory { Default, Bonus, Office, Theme, Custom }
+    /// <summary>Skin categories: the vector (SVG) skins the program names are in Default, others in Bonus.</summary>
+    public static partial class SkinCollectionHelper
+    {
+        static readonly string[] vektorove = { "Basic", "The Bezier", "Office 2019 Colorful", "Office 2019 Black", "Office 2019 White", "Office 2019 Dark Gray", "WXI", "Office 2016 Colorful" };
+        public static SkinCategory GetSkinCategory(string skinName) => Array.IndexOf(vektorove, skinName) >= 0 ? SkinCategory.Default : SkinCategory.Bonus;
+    }
+    public partial class SvgPaletteKey
+    {
+        public SvgPaletteKey(string name) { Name = name; }
+        public string Name { get; }
+    }
+    /// <summary>The palettes by key, as a skin lists its custom palettes.</summary>
+    public partial class SvgPalettes : IEnumerable<KeyValuePair<SvgPaletteKey, Utils.Svg.SvgPalette>>
+    {
+        public IEnumerator<KeyValuePair<SvgPaletteKey, Utils.Svg.SvgPalette>> GetEnumerator() =>
+            map.Select(p => new KeyValuePair<SvgPaletteKey, Utils.Svg.SvgPalette>(new SvgPaletteKey(p.Key), p.Value)).ToList().GetEnumerator();
+        System.Collections.IEnumerator System.Collections.IEnumerable.GetEnumerator() => GetEnumerator();
+    }
+    public partial class SkinSvgPalette
+    {
+        public void SetCustomPalette(Utils.Svg.SvgPalette palette, bool raiseChanged) { CustomPalette = palette; }
+    }
+}
+namespace DevExpress.Utils.Menu
+{
+    /// <summary>A menu header: a caption line that does nothing when clicked.</summary>
+    public partial class DXMenuHeaderItem : DXMenuItem
+    {
+        public DXMenuHeaderItem() { }
+        public DXMenuHeaderItem(string caption) : base(caption) { }
+        internal override ToolStripItem ToToolStrip() => new ToolStripLabel(Caption, ImageOptions.Image ?? Image) { Font = new Font(SystemFonts.MenuFont, FontStyle.Bold), Visible = Visible, Tag = this };
+    }
+    /// <summary>A menu item hosting an editor (its repository item makes a text box in the menu).</summary>
+    public partial class DXEditMenuItem : DXMenuItem
+    {
+        public DXEditMenuItem(string caption, XtraEditors.Repository.RepositoryItem edit, EventHandler click, Image image, Image imageDisabled, int width, int height) : base(caption, click, image)
+        {
+            Edit = edit; Width = width; Height = height;
+        }
+        public XtraEditors.Repository.RepositoryItem Edit { get; }
+        public object EditValue { get; set; }
+        public int Width { get; set; }
+        public int Height { get; set; }
+        internal override ToolStripItem ToToolStrip()
+        {
+            // The editor's tag carries the entry it stands for; its Caption is what the box shows.
+            var entry = Edit?.Tag;
+            var cap = entry?.GetType().GetField("Caption")?.GetValue(entry) ?? entry?.GetType().GetProperty("Caption")?.GetValue(entry);
+            var t = new ToolStripTextBox { Text = Convert.ToString(EditValue ?? cap ?? Caption), Width = Width, ReadOnly = true, Tag = this };
+            t.Click += (s, e) => GenerateClickEvent();
+            return t;
+        }
+    }
+}
