@@ -31,7 +31,7 @@ Public Class MenuTreeMdiListHelper : Inherits MdiMenuHelper
     ''' a default TreeStruct. The toolbar is refreshed from the tree afterwards.
     ''' </summary>
     Public Sub UlozOblubene(FavoritNode As TreeListNode)
-        Dim _oblubene = New List(Of ObneDor.Fw.Data.TreeStruct)
+        Dim _oblubene = New List(Of TreeStruct)
         For i = 0 To FavoritNode.Nodes.Count - 1
             Dim _strom = FavoritNode.Nodes.Item(i).Tag
             Dim _newStrom As TreeStruct = If(_strom Is Nothing, New TreeStruct(), CType(_strom, TreeStruct))

@@ -79,6 +79,8 @@ namespace DevExpress.Utils.Menu
         internal ContextMenuStrip shown;
         public void HidePopup() { shown?.Close(); shown = null; }
         public void Show(Control owner, Point location) { shown = ToContextMenuStrip(); shown.Show(owner, location); }
+        /// <summary>Shows the menu at a point of the control (the menu manager draws nothing here).</summary>
+        public void Show(object menuManager, Control owner, Point location) => Show(owner, location);
     }
 }
 namespace DevExpress.Utils
@@ -99,6 +101,8 @@ namespace DevExpress.XtraNavBar
     }
     public partial class NavLinkCollection
     {
+        /// <summary>Removes the links that show the item.</summary>
+        public void Remove(NavBarItem item) { RemoveAll(l => l.Item == item); owner?.NavBar?.Rebuild(); }
         public void Move(int from, int to)
         {
             if (from < 0 || from >= Count) return;
@@ -184,5 +188,12 @@ namespace DevExpress.Utils.Menu
             t.Click += (s, e) => GenerateClickEvent();
             return t;
         }
+    }
+}
+namespace DevExpress.XtraTreeList
+{
+    public partial class TreeList
+    {
+        public Nodes.TreeListNode AppendNode(object nodeData, int parentNodeId, object tag) => AppendNode(nodeData, FindNodeByID(parentNodeId), tag);
     }
 }
