@@ -12,4 +12,6 @@ Public Enum eIsAdmin
     Admin = 10
     Mam = 10
     No = 1
+    ' The operator (manager) level.
+    [operator] = 50
 End Enum

@@ -197,3 +197,23 @@ namespace DevExpress.XtraTreeList
         public Nodes.TreeListNode AppendNode(object nodeData, int parentNodeId, object tag) => AppendNode(nodeData, FindNodeByID(parentNodeId), tag);
     }
 }
+namespace DevExpress.XtraLayout
+{
+    public partial class LayoutControl
+    {
+        /// <summary>Adds a control with its label next to an item already in the layout.</summary>
+        public LayoutControlItem AddItem(string text, Control control, BaseLayoutItem baseItem, Utils.InsertType insertType)
+        {
+            var i = new LayoutControlItem { Text = text, Control = control };
+            Root.AddItem(i, baseItem, insertType);
+            return i;
+        }
+    }
+}
+namespace DevExpress.XtraEditors.Controls
+{
+    public partial class ComboBoxItemCollection
+    {
+        public void AddRange(System.Collections.ICollection items) { foreach (var i in items) List.Add(i); }
+    }
+}
