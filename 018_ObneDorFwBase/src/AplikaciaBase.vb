@@ -9,6 +9,8 @@ Public Class SpolocneAppBase
     Public Shared Property SkratkaJazyka As eTypJazyka = eTypJazyka.SK
     ''' <summary>True while the logged-in user works on behalf of another user (substitution).</summary>
     Public Property Zastupovanie As Boolean
+    ''' <summary>The data environment's own folder under the program's folder of data environments; empty for none.</summary>
+    Public cestaDP As String = ""
     ''' <summary>Name and identification of the own organisation, written into error reports.</summary>
     Public Property VlastnaOrganizaciaInfo As String = String.Empty
 End Class

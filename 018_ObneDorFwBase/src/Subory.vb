@@ -114,8 +114,8 @@ Public Module Subory
     End Sub
 
     ''' <summary>Deletes a folder with everything in it; a missing folder is left as it is.</summary>
-    Public Sub AdresarVymazat(ByVal cesta As String)
-        If Directory.Exists(cesta) Then Directory.Delete(cesta, True)
+    Public Sub AdresarVymazat(ByVal cesta As String, Optional ByVal ajPodadresare As Boolean = True)
+        If Directory.Exists(cesta) Then Directory.Delete(cesta, ajPodadresare)
     End Sub
 
     ''' <summary>Deletes what a folder holds (files and subfolders) and keeps the folder; items in use are skipped.</summary>

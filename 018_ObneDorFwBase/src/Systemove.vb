@@ -191,7 +191,7 @@ Public Module Systemove
     End Function
 
     ''' <summary>Pings the server; vysledok holds the reply status or the error.</summary>
-    Public Function TestPing(ByVal server As String, ByRef vysledok As String, ByVal timeoutMs As Integer) As Boolean
+    Public Function TestPing(ByVal server As String, ByRef vysledok As String, Optional ByVal timeoutMs As Integer = 1000) As Boolean
         Try
             Using ping As New Net.NetworkInformation.Ping()
                 Dim odpoved = ping.Send(server, timeoutMs)

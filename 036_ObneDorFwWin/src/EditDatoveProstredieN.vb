@@ -170,7 +170,7 @@ Public Class EditDatoveProstredieN
         ' Engine defaults for login, password and extra settings are filled only for a new profile
         ' that is not a copy and has no password yet; in every other case the provider can no
         ' longer be changed.
-        If Me.EditMod = EditMod.Novy And Not Kopia And IsEmpty(Me.EditObjectDatoveprostredie.DbHeslo) Then
+        If Me.EditMod = EditMod.Novy And Not Kopia And Me.EditObjectDatoveprostredie.DbHeslo.IsEmpty Then
             Select Case pEditObjectDatoveprostredie.XpoProvider
                 Case eXPOProviders.MySql
                     Me.BTextUserId.EditValue = "root"

@@ -287,8 +287,8 @@ Public Class MdiMenuHelper
                     rec.Key = lStruct.Key
                     ' Text fields are cut to the column size reported for tOblubeneMdiMenu, so
                     ' long titles are shortened instead of failing on save.
-                    rec.Caption = Left(lStruct.Caption, oAplikaciaData.GetMaxPropertySize(rec.GetType, NameOf(rec.Caption), False))
-                    rec.textNadpis = Left(lStruct.textNadpis, oAplikaciaData.GetMaxPropertySize(rec.GetType, NameOf(rec.textNadpis), False))
+                    rec.Caption = Strings.Left(lStruct.Caption, oAplikaciaData.GetMaxPropertySize(rec.GetType, NameOf(rec.Caption), False))
+                    rec.textNadpis = Strings.Left(lStruct.textNadpis, oAplikaciaData.GetMaxPropertySize(rec.GetType, NameOf(rec.textNadpis), False))
                     ' Positions are always contiguous from 0, whatever values the list held
                     ' before.
                     rec.Pozicia = poradie
@@ -296,7 +296,7 @@ Public Class MdiMenuHelper
                     rec.OidZdroj = lStruct.OidZdroj
                     rec.Typ = lStruct.Typ
                     rec.TypApp = lStruct.TypApp
-                    rec.PovodnyNadpis = Left(lStruct.PovodnyNadpis, oAplikaciaData.GetMaxPropertySize(rec.GetType, NameOf(rec.PovodnyNadpis), False))
+                    rec.PovodnyNadpis = Strings.Left(lStruct.PovodnyNadpis, oAplikaciaData.GetMaxPropertySize(rec.GetType, NameOf(rec.PovodnyNadpis), False))
 
                     poradie += 1
                 Next

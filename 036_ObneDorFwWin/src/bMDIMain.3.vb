@@ -288,7 +288,7 @@ Partial Public Class bMDIMain
         ' Without a source record, the form is created by name, and an unknown name falls back to
         ' FormNedefinovaneOkno. With a source record, the forced layout is cleared and the menu
         ' record decides the form.
-        If IsEmpty(lbDocumentEmpty.OidZdroja) Then
+        If lbDocumentEmpty.OidZdroja.IsEmpty Then
             lform = CType(bMDIMain.Okno.CreateFormByFormName(lbDocumentEmpty.Name, lParamArray, strData), bXtraForm)
 
             If IsNothing(lform) Then

@@ -217,3 +217,24 @@ namespace DevExpress.XtraEditors.Controls
         public void AddRange(System.Collections.ICollection items) { foreach (var i in items) List.Add(i); }
     }
 }
+namespace DevExpress.XtraBars.Helpers
+{
+    public static partial class SkinHelper
+    {
+        /// <summary>Fills the sub-menu with one item per registered skin; choosing one makes it the application's skin.</summary>
+        public static void InitSkinPopupMenu(BarSubItem menu)
+        {
+            foreach (var s in Skins.SkinManager.Default.Skins)
+            {
+                var item = new BarButtonItem { Caption = s.SkinName, Name = "Skin_" + s.SkinName, Manager = menu.Manager };
+                var meno = s.SkinName;
+                item.ItemClick += (o, e) => LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(meno);
+                menu.ItemLinks.Add(item);
+            }
+        }
+    }
+}
+namespace DevExpress.XtraNavBar
+{
+    public partial class NavBarControl { public string PaintStyleName { get; set; } = "Default"; }
+}
