@@ -14,12 +14,12 @@ Public Class PrihlasovaciForm
     ''' <summary>The unit of work over the chosen environment's users; the caller closes it.</summary>
     Public UzivatellUow As UnitOfWorkSun
 
-    Friend ReadOnly ComboProstredie As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 260}
-    Friend ReadOnly TextMeno As New TextBox With {.Width = 260}
-    Friend ReadOnly TextHeslo As New TextBox With {.Width = 260, .UseSystemPasswordChar = True}
-    Friend ReadOnly ButtonPrihlasit As New Button With {.Text = "Prihlásiť", .Width = 100}
-    Friend ReadOnly ButtonProstredia As New Button With {.Text = "Dátové prostredia", .Width = 130}
-    Friend ReadOnly ButtonKoniec As New Button With {.Text = "Koniec", .Width = 100}
+    Public ReadOnly ComboProstredie As New ComboBox With {.Name = "ComboProstredie", .DropDownStyle = ComboBoxStyle.DropDownList, .Width = 260}
+    Public ReadOnly TextMeno As New TextBox With {.Name = "TextMeno", .Width = 260}
+    Public ReadOnly TextHeslo As New TextBox With {.Name = "TextHeslo", .Width = 260, .UseSystemPasswordChar = True}
+    Public ReadOnly ButtonPrihlasit As New Button With {.Name = "ButtonPrihlasit", .Text = "Prihlásiť", .Width = 100}
+    Public ReadOnly ButtonProstredia As New Button With {.Name = "ButtonProstredia", .Text = "Dátové prostredia", .Width = 130}
+    Public ReadOnly ButtonKoniec As New Button With {.Name = "ButtonKoniec", .Text = "Koniec", .Width = 100}
 
     Public Sub New(lSprava As SpravaDatovehoProstredia)
         MyBase.New(lSprava.oAplikaciaWin)
