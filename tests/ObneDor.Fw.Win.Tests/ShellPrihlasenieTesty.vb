@@ -54,7 +54,7 @@ Public Class ShellPrihlasenieTesty
                         vysledok = f.ShowDialog()
                     End Using
                     Assert.Equal(DialogResult.OK, vysledok)
-                    uzivatel.Heslo = f.BTextEditNoveHeslo.Text
+                    uzivatel.Heslo = Prvok(Of Control)(f, "BTextEditNoveHeslo").Text
                 End Using
             Finally
                 DevExpress.XtraEditors.XtraMessageBox.Answer = Nothing

@@ -26,11 +26,12 @@ Public Class ShellProstrediaTesty
             sprava.UowDP.CommitChanges()
             Using KedSaOtvori(Of GridDatoveProstrediaN)(
                 Sub(f)
-                    Dim view = f.UPanelGridDatoveProstredia1.GridView
+                    Dim panel = Prvok(Of uPanelGridDatoveProstredia)(f, "UPanelGridDatoveProstredia1")
+                    Dim view = panel.GridView
                     For i = 0 To view.RowCount - 1
                         If DirectCast(view.GetRow(i), tDatoveProstredie).Nazov = "Druhe" Then view.FocusedRowHandle = i
                     Next
-                    f.UPanelGridDatoveProstredia1.BarButtonVyber2.PerformClick()
+                    panel.BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = "BarButtonVyber2").PerformClick()
                 End Sub)
                 sprava.SpravujDatoveProstredia(sprava.PrihlaseneDatoveProstredie.DatoveProstredie)
             End Using
