@@ -11,6 +11,7 @@ Public Enum eIsAdmin
     ' Names part 036 uses: administrator (the current user has the rights), a plain user.
     Admin = 10
     Mam = 10
+    Ano = 10
     No = 1
     ' The operator (manager) level.
     [operator] = 50

@@ -21,6 +21,7 @@ Public Enum eOpravnenieAgendaUzivatel
     Žiadne = 3
     ' Names part 036 uses: none, and not defined.
     Zadne = 3
+    Odobraný = 3
     NedefinovaneUI = -1
 End Enum
 
@@ -38,4 +39,5 @@ Public Enum eOpravnenieAgendaUzivatelPZ
     Zakázané = 2
     ' The name part 036 uses for no right given (kept out of bulk changes).
     Zadne = -1
+    Povoleny = 1
 End Enum

@@ -43,10 +43,10 @@ Public Class UpanelGridOpravneniaAgenda
     ''' </summary>
     Private Sub NastavPropertyGrid()
         If JeSkupina Then
-            OdtranNeziaduce("Citanie", New [Enum]() {Data.eOpravnenieAgendaUzivatel.Odobraný, CType(-1, Data.eOpravnenieAgendaUzivatel)})
-            OdtranNeziaduce("Zmena", New [Enum]() {Data.eOpravnenieAgendaUzivatel.Odobraný, CType(-1, Data.eOpravnenieAgendaUzivatel)})
-            OdtranNeziaduce("Vymaz", New [Enum]() {Data.eOpravnenieAgendaUzivatel.Odobraný, CType(-1, Data.eOpravnenieAgendaUzivatel)})
-            OdtranNeziaduce("Novy", New [Enum]() {Data.eOpravnenieAgendaUzivatelPZ.Povoleny})
+            OdtranNeziaduce("Citanie", New [Enum]() {Fw.Data.eOpravnenieAgendaUzivatel.Odobraný, CType(-1, Fw.Data.eOpravnenieAgendaUzivatel)})
+            OdtranNeziaduce("Zmena", New [Enum]() {Fw.Data.eOpravnenieAgendaUzivatel.Odobraný, CType(-1, Fw.Data.eOpravnenieAgendaUzivatel)})
+            OdtranNeziaduce("Vymaz", New [Enum]() {Fw.Data.eOpravnenieAgendaUzivatel.Odobraný, CType(-1, Fw.Data.eOpravnenieAgendaUzivatel)})
+            OdtranNeziaduce("Novy", New [Enum]() {Fw.Data.eOpravnenieAgendaUzivatelPZ.Povoleny})
         Else
             OdtranNeziaduce("Citanie", New [Enum]() {CType(-1, Data.eOpravnenieAgendaUzivatel)})
             OdtranNeziaduce("Zmena", New [Enum]() {CType(-1, Data.eOpravnenieAgendaUzivatel)})
@@ -164,7 +164,7 @@ Public Class UpanelGridOpravneniaAgenda
 
             ' Admins and the users panel get no functions submenu, which holds the copy and
             ' bulk-change items.
-            If oAplikaciaData.IsAdmin = Data.eIsAdmin.Ano Or JeVUzivateloch Then
+            If oAplikaciaData.IsAdmin = Fw.Data.eIsAdmin.Ano Or JeVUzivateloch Then
                 BarButtonItemCopyOpr.Enabled = False
                 BarSubItemFunkcieBase.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
             Else
