@@ -434,7 +434,7 @@ Public Class ZamokData
     ''' returned. At or above it, a row counts only if UzivatelZije, reading that user's first
     ''' heartbeat row, still finds the user live.
     ''' </summary>
-    Public Shared Function KolkoUzivatelovZije(lAplikaciaData As AplikaciaData, kolkoMax As Integer) As Integer
+    Public Shared Function KolkoUzivatelovZije(lAplikaciaData As AplikaciaData, Optional kolkoMax As Integer = Integer.MaxValue) As Integer
         Dim tmpCas As Date
         Dim HeartbeatCollekcia As XPCollection(Of tHeartBeat)
         Dim pocitadlo As Integer
