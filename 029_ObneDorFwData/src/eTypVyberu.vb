@@ -42,4 +42,9 @@ Public Enum eTypVyberu
     VsetkyDoklady = 6
     Filter = 5
     Aktualny = 1
+    ' Names part 036 uses in its record-selection dialog.
+    Aktualne_vybrany_riadok = 0
+    Vybrane_riadky_dataTAG_X = 1
+    Vybrane_riadky_dataTAG_V = 2
+    Všetky = 6
 End Enum
