@@ -29,11 +29,6 @@ namespace DevExpress.XtraEditors.ViewInfo
 }
 namespace DevExpress.XtraGrid
 {
-    public partial class GridControlNavigator
-    {
-        public Utils.DefaultBoolean AllowHtmlTextInToolTip { get; set; }
-        public Utils.ToolTipIconType ToolTipIconType { get; set; }
-    }
 }
 namespace DevExpress.XtraGrid.Columns
 {
@@ -79,8 +74,6 @@ namespace DevExpress.Utils.Menu
         internal ContextMenuStrip shown;
         public void HidePopup() { shown?.Close(); shown = null; }
         public void Show(Control owner, Point location) { shown = ToContextMenuStrip(); shown.Show(owner, location); }
-        /// <summary>Shows the menu at a point of the control (the menu manager draws nothing here).</summary>
-        public void Show(object menuManager, Control owner, Point location) => Show(owner, location);
     }
 }
 namespace DevExpress.Utils
