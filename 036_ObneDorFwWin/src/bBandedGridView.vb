@@ -14,7 +14,7 @@ Public Class bBandedGridView
     Inherits DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
     Implements IGridViewSun
     Public Property MoveHistory As GridViewMoveHistory Implements IGridViewSun.MoveHistory
-    Private m_CallingButton As Control
+    Private m_CallingButton As System.Windows.Forms.Control
     ''' <summary>
     ''' Layout-change notices go out only while this is True. It starts False, so column and band
     ''' changes made during setup do not notify the form.
@@ -107,8 +107,8 @@ Public Class bBandedGridView
 #End Region
 
 #Region "Filter"
-    Public Property CallingControl As Control
-        Set(ByVal value As Control)
+    Public Property CallingControl As System.Windows.Forms.Control
+        Set(ByVal value As System.Windows.Forms.Control)
             m_CallingButton = value
         End Set
         Get
@@ -116,7 +116,7 @@ Public Class bBandedGridView
         End Get
     End Property
     Protected Overrides Sub ShowFilterPopup(ByVal column As GridColumn,
-    ByVal bounds As Rectangle, ByVal ownerControl As Control, ByVal creator As Object)
+    ByVal bounds As Rectangle, ByVal ownerControl As System.Windows.Forms.Control, ByVal creator As Object)
 
         ' The Excel filter applies its changes only when the user confirms, not on each click.
         column.OptionsFilter.ImmediateUpdatePopupExcelFilter = DevExpress.Utils.DefaultBoolean.False
