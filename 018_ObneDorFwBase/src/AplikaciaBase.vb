@@ -9,6 +9,8 @@ Public Class SpolocneAppBase
     Public Shared Property SkratkaJazyka As eTypJazyka = eTypJazyka.SK
     ''' <summary>True while the logged-in user works on behalf of another user (substitution).</summary>
     Public Property Zastupovanie As Boolean
+    ''' <summary>The data environment's own folder under the program's folder of data environments; empty for none.</summary>
+    Public cestaDP As String = ""
     ''' <summary>Name and identification of the own organisation, written into error reports.</summary>
     Public Property VlastnaOrganizaciaInfo As String = String.Empty
 End Class
@@ -74,5 +76,19 @@ Public Class AplikaciaBase
     Public Sub Dispose() Implements IDisposable.Dispose
         Dispose(True)
         GC.SuppressFinalize(Me)
+    End Sub
+    ''' <summary>Switches the thread's culture to the language chosen (XX keeps the one in effect).</summary>
+    Public Shared Sub ZapniCultureInfo(akyJazyk As eTypJazyka)
+        Dim kultura As String
+        Select Case akyJazyk
+            Case eTypJazyka.SK : kultura = "sk-SK"
+            Case eTypJazyka.EN : kultura = "en-US"
+            Case eTypJazyka.CZ : kultura = "cs-CZ"
+            Case eTypJazyka.RU : kultura = "ru-RU"
+            Case eTypJazyka.DE : kultura = "de-DE"
+            Case Else : Return
+        End Select
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(kultura)
+        Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo(kultura)
     End Sub
 End Class

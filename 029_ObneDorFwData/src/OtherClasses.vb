@@ -38,4 +38,5 @@ Public Enum eTypSlova
     Singular = Jednotné
     viacSlov = Množné
     PodlaTriedy = 2
+    Mnozne = Množné
 End Enum

@@ -19,4 +19,6 @@ Public Enum ePruhNadpis
     Nezobrazovat = Nezobrazovať
     Jednoduchy = ZobrazovaťJednofarebný
     FarbyAplikacie = ZobrazovaťFarbyPoModuloch
+    ' The name part 036 uses for the plain (one-colour) title bar.
+    Standardny = 1
 End Enum

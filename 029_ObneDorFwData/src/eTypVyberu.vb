@@ -29,4 +29,22 @@ Public Enum eTypVyberu
     VsetkyVgride = Vsetky_zaznamy
     len_X = Vybrané_symbolom_X
     Vsetko = Vsetky_zaznamy
+    ' Names the record-choice forms of 036 (FormVyberZGridu, FormVyberZGridu2, FormVyberZGriduPoznamka)
+    ' use: the 'V' choice (shown as a number range), all records, a custom choice, and 'X'.
+    nieco = 2
+    all = 6
+    urcite = 5
+    Aktualne = 2
+    Vsetky = 6
+    Od_Do = 5
+    Iba_aktualneGridFiltr = 1
+    JednoDoklad = 2
+    VsetkyDoklady = 6
+    Filter = 5
+    Aktualny = 1
+    ' Names part 036 uses in its record-selection dialog.
+    Aktualne_vybrany_riadok = 0
+    Vybrane_riadky_dataTAG_X = 1
+    Vybrane_riadky_dataTAG_V = 2
+    Všetky = 6
 End Enum
