@@ -192,10 +192,6 @@ namespace DevExpress.Utils.Menu
         public void Show(object manager, Control control, Point pos) => ShowPopup(control, pos);
     }
 }
-namespace DevExpress.XtraGrid.Columns
-{
-    public partial class GridColumnSortInfoCollection { public void ClearSorting() { foreach (var i in ToArray()) if (i.Column != null) i.Column.SortOrder = Data.ColumnSortOrder.None; Clear(); } }
-}
 namespace DevExpress.XtraGrid.Views.Grid
 {
     public partial class GridRowInfoCollection { public DevExpress.XtraGrid.Views.Grid.ViewInfo.GridRowInfo GetInfoByHandle(int rowHandle) => this.FirstOrDefault(r => r.RowHandle == rowHandle); }
@@ -204,11 +200,6 @@ namespace DevExpress.XtraBars
 {
     public partial class BarItem { public XtraEditors.Controls.BorderStyles Border { get; set; } }
     public partial class Bar { public int Offset { get; set; } }
-    public partial class LinkPersistInfo
-    {
-        public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string caption, bool beginGroup, bool mostRecentlyUsed, bool visible, int width)
-            : this(userDefine, item, caption, beginGroup, mostRecentlyUsed, visible, width, null, BarItemPaintStyle.Standard) { }
-    }
 }
 namespace DevExpress.XtraBars.Navigation
 {
