@@ -7,7 +7,7 @@ Imports DevExpress.XtraEditors
 ''' validated, the unit of work is committed when the form owns the commit, and AfterSave is raised.
 ''' </summary>
 Public Class _frmEditDetail
-    Inherits bXtraForm
+    Inherits _bxtraFormRozlozenie
 
     Public Event AfterSave()
     Public Event BeforeEditObjectSave(ByRef zrusit As Boolean)
@@ -32,9 +32,16 @@ Public Class _frmEditDetail
     Private _editMod As EditMod = EditMod.Oprava
     Private _readOnly As Boolean
 
-    Protected WithEvents PanelTlacidla As Panel
-    Public WithEvents BSimpleButtonUlozit As bSimpleButton
-    Public WithEvents BSimpleButtonZrusit As bSimpleButton
+    ''' <summary>The form's bottom buttons: previous/next record, save, cancel.</summary>
+    Public WithEvents UcStyriEditTlacitka1 As ucStyriEditTlacitka
+    Public BSimpleButtonUlozit As bSimpleButton
+    Public BSimpleButtonZrusit As bSimpleButton
+    ''' <summary>Items of the form's main bar (BarHlavny of the layout form): its title, save and close, save and new, print, the object tree.</summary>
+    Public WithEvents BarStaticItemNadpis As DevExpress.XtraBars.BarStaticItem
+    Public WithEvents BarButtonItemUlozZavri As DevExpress.XtraBars.BarButtonItem
+    Public WithEvents BarButtonItemNovy As DevExpress.XtraBars.BarButtonItem
+    Public WithEvents BarButtonItemTlacUni As DevExpress.XtraBars.BarButtonItem
+    Public WithEvents BarButtonItemStromObjektu As DevExpress.XtraBars.BarButtonItem
 
     Public Sub New()
         MyBase.New()
@@ -84,18 +91,83 @@ Public Class _frmEditDetail
     End Sub
 
     Private Sub VytvorTlacidla()
-        If PanelTlacidla IsNot Nothing Then Return
-        PanelTlacidla = New Panel With {.Dock = DockStyle.Bottom, .Height = 34}
-        BSimpleButtonUlozit = New bSimpleButton With {.Text = "Uložiť", .Width = 90, .Height = 24, .Top = 5, .Anchor = AnchorStyles.Top Or AnchorStyles.Right, .Name = "BSimpleButtonUlozit"}
-        BSimpleButtonZrusit = New bSimpleButton With {.Text = "Zrušiť", .Width = 90, .Height = 24, .Top = 5, .Anchor = AnchorStyles.Top Or AnchorStyles.Right, .Name = "BSimpleButtonZrusit"}
-        PanelTlacidla.Controls.Add(BSimpleButtonUlozit)
-        PanelTlacidla.Controls.Add(BSimpleButtonZrusit)
-        AddHandler PanelTlacidla.Resize, Sub()
-                                             BSimpleButtonZrusit.Left = PanelTlacidla.Width - 96
-                                             BSimpleButtonUlozit.Left = PanelTlacidla.Width - 192
-                                         End Sub
-        Controls.Add(PanelTlacidla)
+        If UcStyriEditTlacitka1 IsNot Nothing Then Return
+        UcStyriEditTlacitka1 = New ucStyriEditTlacitka With {.Dock = DockStyle.Bottom, .Name = "UcStyriEditTlacitka1"}
+        BSimpleButtonUlozit = UcStyriEditTlacitka1.cmdUlozit
+        BSimpleButtonZrusit = UcStyriEditTlacitka1.cmdZrusit
+        Controls.Add(UcStyriEditTlacitka1)
         CancelButton = BSimpleButtonZrusit
+        BarStaticItemNadpis = New DevExpress.XtraBars.BarStaticItem With {.Name = "BarStaticItemNadpis"}
+        BarButtonItemUlozZavri = New DevExpress.XtraBars.BarButtonItem With {.Name = "BarButtonItemUlozZavri", .Caption = "Uložiť a zavrieť"}
+        BarButtonItemNovy = New DevExpress.XtraBars.BarButtonItem With {.Name = "BarButtonItemNovy", .Caption = "Uložiť a nový"}
+        BarButtonItemTlacUni = New DevExpress.XtraBars.BarButtonItem With {.Name = "BarButtonItemTlacUni", .Caption = "Tlač", .Visibility = DevExpress.XtraBars.BarItemVisibility.Never}
+        BarButtonItemStromObjektu = New DevExpress.XtraBars.BarButtonItem With {.Name = "BarButtonItemStromObjektu", .Caption = "Strom objektu", .Visibility = DevExpress.XtraBars.BarItemVisibility.Never}
+        BarButtonItemUloz.Caption = "Uložiť"
+        BarButtonItemZavri.Caption = "Zavrieť"
+        BarManagerEdit.Items.AddRange(New DevExpress.XtraBars.BarItem() {BarStaticItemNadpis, BarButtonItemUlozZavri, BarButtonItemNovy, BarButtonItemTlacUni, BarButtonItemStromObjektu})
+        BarHlavny.ItemLinks.Insert(0, BarStaticItemNadpis)
+        BarHlavny.ItemLinks.Add(BarButtonItemUloz)
+        BarHlavny.ItemLinks.Add(BarButtonItemUlozZavri)
+        BarHlavny.ItemLinks.Add(BarButtonItemNovy)
+        BarHlavny.ItemLinks.Add(BarButtonItemTlacUni)
+        BarHlavny.ItemLinks.Add(BarButtonItemStromObjektu)
+    End Sub
+
+    Private Sub _frmEditDetail_TextChanged(sender As Object, e As EventArgs) Handles Me.TextChanged
+        If BarStaticItemNadpis IsNot Nothing Then BarStaticItemNadpis.Caption = Text
+    End Sub
+
+    Private Sub UcStyriEditTlacitka1_TlacitkoStlacene(coStlacil As ucStyriEditTlacitka.eTlacitko) Handles UcStyriEditTlacitka1.TlacitkoStlacene
+        Select Case coStlacil
+            Case ucStyriEditTlacitka.eTlacitko.Uloz, ucStyriEditTlacitka.eTlacitko.PrikazUloz
+                Save(SavedType.SaveAndClose)
+            Case ucStyriEditTlacitka.eTlacitko.Zrus
+                Zrus()
+            Case ucStyriEditTlacitka.eTlacitko.Predosly, ucStyriEditTlacitka.eTlacitko.Dalsi
+                PrejdiNaZaznam(If(coStlacil = ucStyriEditTlacitka.eTlacitko.Dalsi, 1, -1))
+        End Select
+    End Sub
+
+    ''' <summary>Saves, then edits the previous/next record of the grid the form was opened from.</summary>
+    Private Sub PrejdiNaZaznam(ByVal posun As Integer)
+        Dim panel = PanelGridParent
+        If panel Is Nothing OrElse panel.GridView Is Nothing Then Return
+        Dim novy = panel.GridView.FocusedRowHandle + posun
+        If novy < 0 OrElse novy >= panel.GridView.DataRowCount Then Return
+        If _readOnly OrElse Uloz(SavedType.SaveOnly) Then
+            panel.GridView.FocusedRowHandle = novy
+            DialogResult = DialogResult.OK
+            Close()
+            panel.EditacnyFormularSpust(_editMod)
+        End If
+    End Sub
+
+    Private Sub Zrus()
+        If EDP Is Nothing OrElse EDP.Commit Then _uow?.RollbackTransaction()
+        DialogResult = DialogResult.Cancel
+        If Not Modal Then Close()
+    End Sub
+
+    Private Sub BarButtonItemUloz_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemUloz.ItemClick
+        Save(SavedType.SaveOnly)
+    End Sub
+
+    Private Sub BarButtonItemUlozZavri_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemUlozZavri.ItemClick
+        Save(SavedType.SaveAndClose)
+    End Sub
+
+    Private Sub BarButtonItemZavri_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemZavri.ItemClick
+        Zrus()
+    End Sub
+
+    ''' <summary>Saves and opens a new record of the same kind from the grid.</summary>
+    Private Sub BarButtonItemNovy_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemNovy.ItemClick
+        If Uloz(SavedType.SaveAndNew) Then
+            Dim panel = PanelGridParent
+            DialogResult = DialogResult.OK
+            Close()
+            panel?.EditacnyFormularSpust(EditMod.Novy)
+        End If
     End Sub
 
     ''' <summary>The edited object.</summary>
@@ -192,19 +264,6 @@ Public Class _frmEditDetail
             DialogResult = DialogResult.OK
             If Not Modal Then Close()
         End If
-    End Sub
-
-    Private Sub BSimpleButtonUlozit_Click(sender As Object, e As EventArgs) Handles BSimpleButtonUlozit.Click
-        If Uloz(SavedType.SaveAndClose) Then
-            DialogResult = DialogResult.OK
-            If Not Modal Then Close()
-        End If
-    End Sub
-
-    Private Sub BSimpleButtonZrusit_Click(sender As Object, e As EventArgs) Handles BSimpleButtonZrusit.Click
-        If EDP Is Nothing OrElse EDP.Commit Then _uow?.RollbackTransaction()
-        DialogResult = DialogResult.Cancel
-        If Not Modal Then Close()
     End Sub
 
     ''' <summary>Blocks editing: every editor of the form becomes read-only (and the save button off).</summary>

@@ -25,6 +25,9 @@ Public Class ucStyriEditTlacitka
     Public Event PredVykonanimClickTlacitka(ByVal coStlacil As eTlacitko, ByRef VykonajTlacitko As Boolean)
     Public Event TlacitkoStlacene(ByVal coStlacil As eTlacitko)
 
+    ''' <summary>The record is saved as a new copy (the form offers it; set by the edit forms that copy records).</summary>
+    Public Property NovyKopia As Boolean
+
     Public WithEvents cmdPredosly As bSimpleButton
     Public WithEvents cmdDalsi As bSimpleButton
     Public WithEvents cmdUlozit As bSimpleButton
