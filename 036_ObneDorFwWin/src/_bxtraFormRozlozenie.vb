@@ -1,9 +1,6 @@
-Partial Public Class _bxtraFormRozlozenie
-
-    ''' <summary>Builds the form's bar (BarManagerEdit with BarHlavny: functions, save, close, view).</summary>
-    Public Sub New()
-        MyBase.New()
-        InitializeComponent()
-    End Sub
+''' <summary>
+''' Toolbar, shortcuts and view picker are defined in the designer partial.
+''' </summary>
+Class _bxtraFormRozlozenie
 
 End Class
