@@ -20,7 +20,7 @@ End Class
 ''' (ROTDict), the year/period/application it works in (ROT) and the look settings every window reads.
 ''' The last one created without the "bez" flag is the current one (AplikaciaBase.AplikaciaData).
 ''' </summary>
-Public Class AplikaciaBase
+Partial Public Class AplikaciaBase
     Implements IDisposable
 
     ''' <summary>Focus colour of editors when the user has chosen none.</summary>

@@ -18,7 +18,7 @@ End Enum
 ''' (pod dočasným priečinkom systému); vracajú sa s oddeľovačom na konci a pri prvom
 ''' použití sa vytvoria.
 ''' </summary>
-Public Class Cesty
+Partial Public Class Cesty
 
     ''' <summary> Druhy predvolených priečinkov (podpriečinky pod Default). </summary>
     Public Enum eTypDefault

@@ -1,7 +1,7 @@
 Imports System.Drawing.Drawing2D
 
 ''' <summary> Kreslenie malých ikon (kruhové a koláčové značky na mapu). </summary>
-Public Class Graficke
+Partial Public Class Graficke
 
     ''' <summary>Tabs of tabbed windows are laid out in several rows (the user's graphic setting).</summary>
     Public Shared Property MultilineTabs As Boolean

@@ -6,7 +6,7 @@ Imports System.Text
 ''' Práca so súbormi a priečinkami. Text sa bez udaného kódovania číta a zapisuje
 ''' v kódovej stránke Windows-1250.
 ''' </summary>
-Public Module Subory
+Partial Public Module Subory
 
     Private ReadOnly Property PredvoleneKodovanie As Encoding
         Get

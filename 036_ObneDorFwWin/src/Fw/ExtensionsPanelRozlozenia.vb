@@ -18,4 +18,10 @@ Public Module ExtensionsPanelRozlozenia
     Public Function lparenform(ByVal panel As IPanelRozlozenia) As Form
         Return CType(CallByName(panel, "lparenform", CallType.Get), Form)
     End Function
+
+    ''' <summary>The panel's name as its layout files are named.</summary>
+    <Extension>
+    Public Function lpanelName(ByVal panel As IPanelRozlozenia) As String
+        Return CStr(CallByName(panel, "lpanelName", CallType.Get))
+    End Function
 End Module

@@ -1,0 +1,112 @@
+Imports System.Drawing
+Imports System.IO
+
+' Members the window framework (036) calls on the base classes: layout and temporary folders, program
+' version, read-only and name checks of files, image helpers, the platform.
+
+Partial Public Class Cesty
+    ''' <summary>Folder of saved layouts and settings: the common one, or the user's (under the panel's prefix); lLenCesta only names it.</summary>
+    Public Function UsersDir(ByVal pPodadresar As String, ByVal pSpolocny As Boolean, Optional ByVal pLogin As String = "", Optional ByVal pPrefix As String = "", Optional ByVal lLenCesta As Boolean = False) As String
+        Dim koren As String = If(pSpolocny OrElse String.IsNullOrEmpty(pLogin), Settings, SettingsUzivatel(pLogin))
+        Dim cesta As String = Retazce.AddBs(Path.Combine(koren, If(pPrefix, ""), If(pPodadresar, "")))
+        If Not lLenCesta Then Subory.AdresarKontrolaVytvor(cesta, True)
+        Return cesta
+    End Function
+
+    ''' <summary>Folder of one window's settings (common, or the user's).</summary>
+    Public Function SettingDir(ByVal pNazov As String, ByVal pSpolocny As Boolean, Optional ByVal pLogin As String = "") As String
+        Return UsersDir(pNazov, pSpolocny, pLogin)
+    End Function
+
+    ''' <summary>A named folder in the temporary folder.</summary>
+    Public Function TempSubDir(ByVal pPodadresar As String) As String
+        Return Priecinok(Temp, pPodadresar)
+    End Function
+
+    ''' <summary>A new, empty folder in the temporary folder.</summary>
+    Public ReadOnly Property TempNewGuid As String
+        Get
+            Return Priecinok(Temp, Guid.NewGuid().ToString("N"))
+        End Get
+    End Property
+
+    ''' <summary>Folder of the report definitions.</summary>
+    Public ReadOnly Property ReportsFolder As String
+        Get
+            Return Priecinok(Adresar, "Reports").TrimEnd("\"c, "/"c)
+        End Get
+    End Property
+End Class
+
+Partial Public Module Subory
+    Public Enum eTypReadOnly
+        Neexistuje = -1
+        Zapisovatelny = 0
+        [ReadOnly] = 1
+    End Enum
+
+    ''' <summary>Whether the file is read-only (for instance locked by source control), writable, or missing.</summary>
+    Public Function JeSuborReadOnly(ByVal pSubor As String) As eTypReadOnly
+        If Not File.Exists(pSubor) Then Return eTypReadOnly.Neexistuje
+        Return If((File.GetAttributes(pSubor) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly, eTypReadOnly.ReadOnly, eTypReadOnly.Zapisovatelny)
+    End Function
+
+    ''' <summary>The file name with every character a name cannot hold replaced by pNahrada.</summary>
+    Public Function VratKorektnyNazovSuboru(ByVal pNazov As String, ByVal pNahrada As Char) As String
+        If pNazov Is Nothing Then Return ""
+        Dim zle = Path.GetInvalidFileNameChars()
+        Return New String(pNazov.Select(Function(c) If(zle.Contains(c), pNahrada, c)).ToArray())
+    End Function
+
+    ''' <summary>The program file's version.</summary>
+    Public Function ProgramVerzia(ByVal cesta As String) As String
+        Return FileVersionInfo.GetVersionInfo(cesta).FileVersion
+    End Function
+
+    ''' <summary>The program file's build date (its last write).</summary>
+    Public Function ProgramVerziaDatum(ByVal cesta As String) As String
+        Return File.GetLastWriteTime(cesta).ToString("dd.MM.yyyy")
+    End Function
+End Module
+
+Partial Public Module Retazce
+    ''' <summary>Whether the text can be a file (or, with pAdresar, a folder) name: not empty and no character a name cannot hold.</summary>
+    Public Function JeKorektnyNazovSuboru(ByVal pNazov As String, Optional ByVal pAdresar As Boolean = False) As Boolean
+        If String.IsNullOrWhiteSpace(pNazov) Then Return False
+        Return pNazov.IndexOfAny(Path.GetInvalidFileNameChars()) < 0
+    End Function
+End Module
+
+Partial Public Class Graficke
+    ''' <summary>The picture scaled to fit pVelkost, keeping its proportions.</summary>
+    Public Shared Function ResizeImage(ByVal pObrazok As Image, ByVal pVelkost As Size) As Image
+        If pObrazok Is Nothing Then Return Nothing
+        Dim pomer As Double = Math.Min(pVelkost.Width / pObrazok.Width, pVelkost.Height / pObrazok.Height)
+        Dim sirka = Math.Max(1, CInt(pObrazok.Width * pomer)), vyska = Math.Max(1, CInt(pObrazok.Height * pomer))
+        Dim bmp As New Bitmap(sirka, vyska)
+        Using g = Graphics.FromImage(bmp)
+            g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+            g.DrawImage(pObrazok, 0, 0, sirka, vyska)
+        End Using
+        Return bmp
+    End Function
+
+    ''' <summary>The picture of a file, read into memory so the file stays free.</summary>
+    Public Shared Function ImageFromFile(ByVal pSubor As String) As Image
+        Using ms As New MemoryStream(File.ReadAllBytes(pSubor))
+            Using img = Image.FromStream(ms)
+                Return New Bitmap(img)
+            End Using
+        End Using
+    End Function
+End Class
+
+Partial Public Class AplikaciaBase
+    ''' <summary>True when the program runs on macOS.</summary>
+    Public Shared ReadOnly Property macintosh As Boolean
+        Get
+            Return Environment.OSVersion.Platform = PlatformID.MacOSX OrElse
+                (Environment.OSVersion.Platform = PlatformID.Unix AndAlso Directory.Exists("/System/Library/CoreServices"))
+        End Get
+    End Property
+End Class
