@@ -30,9 +30,8 @@ namespace DevExpress.XtraEditors.Controls
     public enum HotTrackSelectMode { SelectItemOnHotTrack, SelectItemOnHotTrackEx, SelectItemOnClick }
     public enum ButtonStates { None, Hottrack, Pressed, Disabled }
 
-    public partial class EditorButtonImageOptions
+    public partial class EditorButtonImageOptions : Utils.ImageCollectionImageOptions
     {
-        public Image Image { get; set; }
         public object SvgImage { get; set; }
         public Size SvgImageSize { get; set; }
         public ImageLocation Location { get; set; }

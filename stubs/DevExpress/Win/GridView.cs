@@ -26,7 +26,7 @@ namespace DevExpress.XtraGrid.Views.Grid
     public enum NewItemRowPosition { None, Top, Bottom }
     public enum ShowFilterPanelMode { Default, ShowAlways, Never }
     public enum DetailMode { Default, Classic, Embedded, ExtendedSync }
-    public enum GridMenuType { User, Summary, Column, Group, Row, AutoFilter }
+    public enum GridMenuType { User, Summary, Column, Group, Row, AutoFilter, GroupPanel }
     public enum GridState { Normal, Editing, ColumnDragging, ColumnSizing, Selection }
     public partial class GridViewAppearances : BaseAppearanceCollection
     {

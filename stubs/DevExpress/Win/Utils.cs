@@ -291,7 +291,7 @@ namespace DevExpress.Utils
         public ToolTipControllerShowEventArgs CreateShowArgs() => new ToolTipControllerShowEventArgs();
         protected internal void RaiseGetActiveObjectInfo(ToolTipControllerGetActiveObjectInfoEventArgs e) => GetActiveObjectInfo?.Invoke(this, e);
     }
-    public partial class ImageCollectionImageOptions { }
+    public partial class ImageCollectionImageOptions { public Image Image { get; set; } }
     /// <summary>A list of images kept with their names (handed on to a Windows Forms ImageList for controls that want one).</summary>
     public partial class ImageCollection : Component
     {

@@ -230,3 +230,72 @@ namespace DevExpress.Xpo.Helpers
 {
     public partial class XpoServerModeCore { public void Refresh() => Reload(); }
 }
+namespace DevExpress.Data.Filtering
+{
+    public partial class BinaryOperator
+    {
+        /// <summary>A comparison of an expression with a value.</summary>
+        public BinaryOperator(CriteriaOperator left, object right, BinaryOperatorType type) : this(left, right as CriteriaOperator ?? new OperandValue(right), type) { }
+    }
+    public partial class BetweenOperator
+    {
+        public BetweenOperator(CriteriaOperator test, CriteriaOperator begin, object end) : this(test, begin, end as CriteriaOperator ?? new OperandValue(end)) { }
+    }
+}
+namespace DevExpress.XtraEditors.DXErrorProvider
+{
+    public partial class ValidationRule { public ValidationRule() { } public ValidationRule(string name) { Name = name; } public string Name { get; set; } }
+    public partial class ConditionValidationRule { public ConditionValidationRule(string name) : base(name) { } }
+}
+namespace DevExpress.XtraEditors
+{
+    public partial class BaseEdit
+    {
+        /// <summary>Whether the value counts as empty (Nothing or DBNull).</summary>
+        protected bool IsNullValue(object value) => value == null || value is DBNull;
+        public void BeginUpdate() => SuspendLayout();
+        public void EndUpdate() => ResumeLayout();
+    }
+    public partial class BaseListBoxControl { public DefaultBoolean AllowHtmlDraw { get; set; } }
+}
+namespace DevExpress.XtraGrid.Views.Base
+{
+    public enum IconItemSelectionMode { Default, Click, MultiSelect }
+    public partial class ColumnViewOptionsSelection
+    {
+        public bool AllowMarqueeSelection { get; set; }
+        public IconItemSelectionMode ItemSelectionMode { get; set; }
+    }
+}
+namespace DevExpress.XtraGrid.Menu
+{
+    /// <summary>Images of the grid's column menu.</summary>
+    public static partial class GridMenuImages
+    {
+        public static readonly ImageList Column = MakeColumn();
+        static ImageList MakeColumn()
+        {
+            var l = new ImageList { ImageSize = new Size(16, 16) };
+            Color[] farby = { Color.SteelBlue, Color.SeaGreen, Color.DarkOrange, Color.SlateGray, Color.IndianRed };
+            foreach (var f in farby) { var b = new Bitmap(16, 16); using (var g = Graphics.FromImage(b)) { g.Clear(Color.Transparent); using (var br = new SolidBrush(f)) g.FillRectangle(br, 3, 3, 10, 10); } l.Images.Add(b); }
+            return l;
+        }
+    }
+    public partial class GridViewMenu
+    {
+        /// <summary>A menu item whose click is handled by the menu (its tag tells which).</summary>
+        protected Utils.Menu.DXMenuItem CreateMenuItem(string caption, Image image, object tag, bool beginGroup)
+        {
+            var i = new Utils.Menu.DXMenuItem(caption, OnMenuItemClick, image) { Tag = tag, BeginGroup = beginGroup };
+            return i;
+        }
+        protected Utils.Menu.DXMenuCheckItem CreateMenuCheckItem(string caption, bool check, Image image, object tag, bool beginGroup)
+        {
+            var i = new Utils.Menu.DXMenuCheckItem(caption, check) { Image = image, Tag = tag, BeginGroup = beginGroup };
+            i.Click += OnMenuItemClick;
+            return i;
+        }
+        /// <summary>Lets the view's handlers take the click first; True when one handled it.</summary>
+        protected bool RaiseClickEvent(object sender, object item) => false;
+    }
+}
