@@ -34,6 +34,7 @@ namespace DevExpress.XtraReports.UI
             size = new SizeF(report.PageWidth * k, report.PageHeight * k);
             var rows = report.Rows().ToList();
             object first = rows.FirstOrDefault();
+            report.currentRow = first;
             NewPage(first);
             foreach (var b in report.Bands.OfType<ReportHeaderBand>()) Place(b, first);
             var detail = report.Bands.OfType<DetailBand>().FirstOrDefault();
@@ -41,9 +42,11 @@ namespace DevExpress.XtraReports.UI
             {
                 var list = rows.Count > 0 ? rows : Enumerable.Repeat<object>(null, Math.Max(0, report.DetailCountOnEmptyDataSource)).ToList();
                 bool firstRow = true;
+                report.RowCount = rows.Count; report.CurrentRowIndex = -1;
                 foreach (var row in list)
                 {
                     if (stop()) break;
+                    report.currentRow = row; report.CurrentRowIndex++;
                     if (!firstRow && detail.PageBreak == PageBreak.BeforeBand) NewPage(row);
                     Place(detail, row);
                     if (detail.PageBreak == PageBreak.AfterBand) NewPage(row);

@@ -181,6 +181,7 @@ namespace DevExpress.XtraPrinting
         public ProgressReflector ProgressReflector { get; set; }
         public bool ShowPrintStatusDialog { get; set; }
         public bool ShowMarginsWarning { get; set; } = true;
+        public bool ContinuousPageNumbering { get; set; }
         public bool Landscape { get; set; }
         public PrinterSettings PrinterSettings { get; set; } = new PrinterSettings();
         public string DocumentName { get; set; } = "";

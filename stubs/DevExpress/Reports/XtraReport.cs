@@ -256,6 +256,13 @@ namespace DevExpress.XtraReports.UI
     {
         public object DataSource { get; set; }
         public string DataMember { get; set; } = "";
+        internal object currentRow;
+        /// <summary>The data row being laid out (during CreateDocument).</summary>
+        public object GetCurrentRow() => currentRow;
+        public object GetCurrentColumnValue(string columnName) => ReportLayouter.DataValue(currentRow, columnName);
+        public T GetCurrentColumnValue<T>(string columnName) { var v = GetCurrentColumnValue(columnName); return v == null || v is DBNull ? default(T) : v is T t ? t : (T)Convert.ChangeType(v, typeof(T)); }
+        public int CurrentRowIndex { get; internal set; } = -1;
+        public int RowCount { get; internal set; }
     }
 
     public partial class XtraReport : XtraReportBase
