@@ -52,6 +52,8 @@ namespace DevExpress.XtraPrinting.Export
             var objs = new List<byte[]>();
             int Add(string s) { objs.Add(Encoding.ASCII.GetBytes(s)); return objs.Count; }
             int AddBytes(byte[] b) { objs.Add(b); return objs.Count; }
+            var streams = new Dictionary<int, (string dict, byte[] data)>();
+            int AddStream(string dict, byte[] data) { objs.Add(null); streams[objs.Count] = (dict, data); return objs.Count; }
             // 1 catalog, 2 pages, 3-6 fonts; pages follow
             Add("<< /Type /Catalog /Pages 2 0 R >>");
             Add(""); // pages, filled later
@@ -87,9 +89,7 @@ namespace DevExpress.XtraPrinting.Export
                         else if (b is ImageBrick im && im.Image != null)
                         {
                             byte[] jpg; using (var ms = new MemoryStream()) { using (var bmp = new Bitmap(im.Image)) bmp.Save(ms, ImageFormat.Jpeg); jpg = ms.ToArray(); }
-                            var head = Encoding.ASCII.GetBytes($"<< /Type /XObject /Subtype /Image /Width {im.Image.Width} /Height {im.Image.Height} /ColorSpace /DeviceRGB /BitsPerComponent 8 /Filter /DCTDecode /Length {jpg.Length} >>\nstream\n");
-                            var tail = Encoding.ASCII.GetBytes("\nendstream");
-                            int io = AddBytes(head.Concat(jpg).Concat(tail).ToArray());
+                            int io = AddStream($"/Type /XObject /Subtype /Image /Width {im.Image.Width} /Height {im.Image.Height} /ColorSpace /DeviceRGB /BitsPerComponent 8 /Filter /DCTDecode", jpg);
                             string nm = "Im" + images.Count; images.Add((nm, io));
                             var fr = PageRenderer.Fit(im.Image, new RectangleF(x, y, w, h), im.SizeMode);
                             sb.Append($"q {F(fr.Width)} 0 0 {F(fr.Height)} {F(fr.X)} {F(fr.Y)} cm /{nm} Do Q\n");
@@ -105,14 +105,23 @@ namespace DevExpress.XtraPrinting.Export
                         }
                     }
                     var content = Encoding.GetEncoding("iso-8859-1").GetBytes(sb.ToString());
-                    int co = AddBytes(Encoding.ASCII.GetBytes($"<< /Length {content.Length} >>\nstream\n").Concat(content).Concat(Encoding.ASCII.GetBytes("\nendstream")).ToArray());
+                    int co = AddStream("", content);
                     string xo = images.Count == 0 ? "" : " /XObject << " + string.Join(" ", images.Select(i => $"/{i.name} {i.obj} 0 R")) + " >>";
                     kids.Add(Add($"<< /Type /Page /Parent 2 0 R /MediaBox [0 0 {F(pw)} {F(ph)}] /Resources << /Font << /F1 3 0 R /F2 4 0 R /F3 5 0 R /F4 6 0 R >>{xo} >> /Contents {co} 0 R >>"));
                 }
             }
             objs[1] = Encoding.ASCII.GetBytes($"<< /Type /Pages /Kids [{string.Join(" ", kids.Select(k => k + " 0 R"))}] /Count {kids.Count} >>");
             var title = options?.DocumentOptions?.Title;
-            int info = Add($"<< /Producer (ObneDor report stand-in){(string.IsNullOrEmpty(title) ? "" : " /Title (" + Esc(ToAnsi(title)) + ")")} >>");
+            var sec = PdfSecurity.Create(options?.PasswordSecurityOptions);
+            int infoNum = objs.Count + 1;
+            string Str(string text) => sec == null ? "(" + Esc(ToAnsi(text)) + ")" : "<" + BitConverter.ToString(sec.Encrypt(infoNum, ToAnsi(text))).Replace("-", "") + ">";
+            int info = Add($"<< /Producer {Str("ObneDor report stand-in")}{(string.IsNullOrEmpty(title) ? "" : " /Title " + Str(title))} >>");
+            int encrypt = sec == null ? 0 : Add(sec.Dictionary());
+            foreach (var kv in streams)
+            {
+                var data = sec == null ? kv.Value.data : sec.Encrypt(kv.Key, kv.Value.data);
+                objs[kv.Key - 1] = Encoding.ASCII.GetBytes($"<< {kv.Value.dict} /Length {data.Length} >>\nstream\n").Concat(data).Concat(Encoding.ASCII.GetBytes("\nendstream")).ToArray();
+            }
 
             var offsets = new List<long>();
             void W(byte[] b) => output.Write(b, 0, b.Length);
@@ -127,7 +136,8 @@ namespace DevExpress.XtraPrinting.Export
             long xref = pos;
             WS($"xref\n0 {objs.Count + 1}\n0000000000 65535 f \n");
             foreach (var o in offsets) WS(o.ToString("0000000000") + " 00000 n \n");
-            WS($"trailer\n<< /Size {objs.Count + 1} /Root 1 0 R /Info {info} 0 R >>\nstartxref\n{xref}\n%%EOF\n");
+            var enc = sec == null ? "" : $" /Encrypt {encrypt} 0 R /ID [<{sec.IdHex}> <{sec.IdHex}>]";
+            WS($"trailer\n<< /Size {objs.Count + 1} /Root 1 0 R /Info {info} 0 R{enc} >>\nstartxref\n{xref}\n%%EOF\n");
         }
 
         static string Rgb(Color c) => $"{F(c.R / 255f)} {F(c.G / 255f)} {F(c.B / 255f)}";
@@ -165,6 +175,73 @@ namespace DevExpress.XtraPrinting.Export
                 }
                 sb.Append("ET\n");
             }
+        }
+    }
+
+    /// <summary>The PDF standard security handler (RC4, 128-bit key, revision 3): open and permissions passwords, permissions.</summary>
+    internal sealed class PdfSecurity
+    {
+        static readonly byte[] Pad = { 0x28, 0xBF, 0x4E, 0x5E, 0x4E, 0x75, 0x8A, 0x41, 0x64, 0x00, 0x4E, 0x56, 0xFF, 0xFA, 0x01, 0x08, 0x2E, 0x2E, 0x00, 0xB6, 0xD0, 0x68, 0x3E, 0x80, 0x2F, 0x0C, 0xA9, 0xFE, 0x64, 0x53, 0x69, 0x7A };
+        byte[] key, o, u, id; int p;
+        public string IdHex => BitConverter.ToString(id).Replace("-", "");
+
+        public static PdfSecurity Create(PdfPasswordSecurityOptions opt)
+        {
+            if (opt == null || string.IsNullOrEmpty(opt.OpenPassword) && string.IsNullOrEmpty(opt.PermissionsPassword)) return null;
+            var s = new PdfSecurity();
+            int perm = -4 & ~(4 | 8 | 16 | 32 | 256 | 512 | 1024 | 2048);
+            var po = opt.PermissionsOptions;
+            if (po.PrintingPermissions != PrintingPermissions.None) perm |= 4;
+            if (po.PrintingPermissions == PrintingPermissions.HighResolution) perm |= 2048;
+            if (po.EnableCopying) perm |= 16 | 512;
+            switch (po.ChangingPermissions)
+            {
+                case ChangingPermissions.InsertingDeletingRotating: perm |= 1024; break;
+                case ChangingPermissions.FillingSigning: perm |= 256; break;
+                case ChangingPermissions.CommentingFillingSigning: perm |= 256 | 32; break;
+                case ChangingPermissions.AnyExceptExtractingPages: perm |= 8 | 32 | 256 | 1024; break;
+            }
+            s.p = perm;
+            s.id = Guid.NewGuid().ToByteArray();
+            byte[] user = Padded(opt.OpenPassword), owner = Padded(string.IsNullOrEmpty(opt.PermissionsPassword) ? opt.OpenPassword : opt.PermissionsPassword);
+            using (var md5 = System.Security.Cryptography.MD5.Create())
+            {
+                var ok = md5.ComputeHash(owner);
+                for (int i = 0; i < 50; i++) ok = md5.ComputeHash(ok);
+                var o = Rc4(ok, user);
+                for (int i = 1; i <= 19; i++) o = Rc4(ok.Select(b => (byte)(b ^ i)).ToArray(), o);
+                s.o = o;
+                var k = md5.ComputeHash(user.Concat(o).Concat(BitConverter.GetBytes(perm)).Concat(s.id).ToArray());
+                for (int i = 0; i < 50; i++) k = md5.ComputeHash(k);
+                s.key = k;
+                var uu = Rc4(k, md5.ComputeHash(Pad.Concat(s.id).ToArray()));
+                for (int i = 1; i <= 19; i++) uu = Rc4(k.Select(b => (byte)(b ^ i)).ToArray(), uu);
+                s.u = uu.Concat(new byte[16]).ToArray();
+            }
+            return s;
+        }
+        static byte[] Padded(string pw) { var b = PdfWriter.ToAnsi(pw ?? ""); return b.Take(32).Concat(Pad).Take(32).ToArray(); }
+        static string Hex(byte[] b) => BitConverter.ToString(b).Replace("-", "");
+        public string Dictionary() => $"<< /Filter /Standard /V 2 /R 3 /Length 128 /O <{Hex(o)}> /U <{Hex(u)}> /P {p} >>";
+        public byte[] Encrypt(int objNum, byte[] data)
+        {
+            using (var md5 = System.Security.Cryptography.MD5.Create())
+            {
+                var k = md5.ComputeHash(key.Concat(new[] { (byte)objNum, (byte)(objNum >> 8), (byte)(objNum >> 16), (byte)0, (byte)0 }).ToArray());
+                return Rc4(k, data);
+            }
+        }
+        static byte[] Rc4(byte[] key, byte[] data)
+        {
+            var S = Enumerable.Range(0, 256).Select(i => (byte)i).ToArray();
+            for (int i = 0, j = 0; i < 256; i++) { j = (j + S[i] + key[i % key.Length]) & 255; var t = S[i]; S[i] = S[j]; S[j] = t; }
+            var r = new byte[data.Length];
+            for (int n = 0, i = 0, j = 0; n < data.Length; n++)
+            {
+                i = (i + 1) & 255; j = (j + S[i]) & 255; var t = S[i]; S[i] = S[j]; S[j] = t;
+                r[n] = (byte)(data[n] ^ S[(S[i] + S[j]) & 255]);
+            }
+            return r;
         }
     }
 
