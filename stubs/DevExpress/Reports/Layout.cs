@@ -249,50 +249,53 @@ namespace DevExpress.XtraReports.UI
         }
     }
 
-    /// <summary>The .repx layout file: bands, controls and their settings as XML, written and read back.</summary>
+    /// <summary>The .repx layout file: the report, its bands and controls and their settings as XML in the suite's
+    /// shape (numbered Item elements, ControlType, "x,y" pairs, "Arial, 9.75pt, style=Bold" fonts), written and read back.</summary>
     public static class RepxSerializer
     {
         static readonly string[] ReportProps = { "Name", "DisplayName", "DataMember", "PageWidth", "PageHeight", "PaperKind", "Landscape", "ReportUnit", "Dpi", "Version", "PrinterName", "FilterString", "Font", "Margins", "ScriptLanguage", "ScriptsSource", "DetailCountOnEmptyDataSource" };
-        static readonly HashSet<string> Skip = new HashSet<string> { "Parent", "RootReport", "Report", "Controls", "DataBindings", "StylePriority", "Site", "Container", "Tag", "BoundsF", "HeightF", "WidthF", "LeftF", "TopF", "Cells", "Rows", "Bands", "DataSource", "Parameters", "PrintingSystem", "Pages", "DataAdapter", "Image", "Symbology", "MultiColumn", "HierarchyPrintOptions", "ScriptReferences", "BinaryData", "Summary", "StyleSheet" };
+        static readonly HashSet<string> Skip = new HashSet<string> { "Parent", "RootReport", "Report", "Controls", "DataBindings", "StylePriority", "Site", "Container", "Tag", "BoundsF", "HeightF", "WidthF", "LeftF", "TopF", "Cells", "Rows", "Bands", "DataSource", "Parameters", "PrintingSystem", "Pages", "DataAdapter", "Image", "Symbology", "MultiColumn", "HierarchyPrintOptions", "ScriptReferences", "BinaryData", "Summary", "StyleSheet", "ReportPrintOptions", "ExportOptions", "CurrentRowIndex", "RowCount" };
+        static readonly CultureInfo Inv = CultureInfo.InvariantCulture;
+
+        static XElement Items(string name, IEnumerable<XElement> items)
+        {
+            var x = new XElement(name); int i = 0;
+            foreach (var it in items) { it.Name = "Item" + (++i); x.Add(it); }
+            return x;
+        }
+        static IEnumerable<XElement> ItemsOf(XElement x, string name) => x?.Element(name)?.Elements().Where(e => e.Name.LocalName.StartsWith("Item")) ?? Enumerable.Empty<XElement>();
 
         public static void Save(XtraReport report, Stream stream)
         {
-            var root = new XElement("XtraReportsLayoutSerializer", new XAttribute("ControlType", report.GetType().FullName));
+            var root = new XElement("XtraReportsLayoutSerializer", new XAttribute("SerializerVersion", "21.2"), new XAttribute("ControlType", report.GetType().FullName));
             foreach (var p in ReportProps) Put(root, report, p);
-            var bands = new XElement("Bands");
-            foreach (var b in report.Bands) bands.Add(Control(b));
-            root.Add(bands);
-            var pars = new XElement("Parameters");
-            foreach (var p in report.Parameters)
-                pars.Add(new XElement("Parameter", new XAttribute("Name", p.Name), new XAttribute("Type", p.Type?.FullName ?? "System.String"), new XAttribute("Visible", p.Visible), new XAttribute("Description", p.Description ?? ""), p.Value == null ? null : new XAttribute("Value", Convert.ToString(p.Value, CultureInfo.InvariantCulture))));
-            root.Add(pars);
-            var styles = new XElement("StyleSheet");
-            foreach (var st in report.StyleSheet)
+            root.Add(Items("Bands", report.Bands.Select(Control)));
+            root.Add(Items("StyleSheet", report.StyleSheet.Select(st =>
             {
-                var sx = new XElement("Style");
+                var sx = new XElement("Item");
                 foreach (var n in new[] { "Name", "Font", "ForeColor", "BackColor", "BorderColor", "Borders", "BorderWidth", "TextAlignment" }) Put(sx, st, n);
-                styles.Add(sx);
-            }
-            root.Add(styles);
+                return sx;
+            })));
+            root.Add(Items("Parameters", report.Parameters.Select(p => new XElement("Item", new XAttribute("Name", p.Name), new XAttribute("Type", p.Type?.FullName ?? "System.String"), new XAttribute("Visible", p.Visible), new XAttribute("Description", p.Description ?? ""), p.Value == null ? null : new XAttribute("ValueInfo", Convert.ToString(p.Value, Inv))))));
             new XDocument(root).Save(stream);
         }
 
         static XElement Control(XRControl c)
         {
-            var x = new XElement("Item", new XAttribute("ControlType", c.GetType().FullName));
+            var x = new XElement("Item", new XAttribute("ControlType", c.GetType().Name));
             foreach (var p in c.GetType().GetProperties(BindingFlags.Public | BindingFlags.Instance))
                 if (p.CanRead && p.CanWrite && !Skip.Contains(p.Name) && p.GetIndexParameters().Length == 0 && p.DeclaringType.Namespace != null && p.DeclaringType.Namespace.StartsWith("DevExpress"))
                     Put(x, c, p.Name);
-            if (c is XRBarCode bc && bc.Symbology != null) x.Add(new XAttribute("Symbology", bc.Symbology.GetType().Name));
+            if (c is XRBarCode bc && bc.Symbology != null) x.Add(new XElement("Symbology", new XAttribute("Name", bc.Symbology.GetType().Name)));
             if (c.DataBindings.Count > 0)
-                x.Add(new XElement("DataBindings", c.DataBindings.Select(b => new XElement("Binding", new XAttribute("PropertyName", b.PropertyName), new XAttribute("DataMember", b.DataMember ?? ""), new XAttribute("FormatString", b.FormatString ?? ""), b.DataSource is Parameters.Parameter prm ? new XAttribute("Parameter", prm.Name) : null))));
-            IEnumerable<XRControl> kids = c is XRTable t ? t.Rows.Cast<XRControl>() : c is XRTableRow r ? r.Cells.Cast<XRControl>() : c.Controls;
-            if (c is XRTableCell cell) kids = cell.Controls;
-            var list = kids.ToList();
-            if (list.Count > 0) x.Add(new XElement("Controls", list.Select(Control)));
+                x.Add(Items("DataBindings", c.DataBindings.Select(b => new XElement("Item", new XAttribute("PropertyName", b.PropertyName), new XAttribute("DataMember", b.DataMember ?? ""), new XAttribute("FormatString", b.FormatString ?? ""), b.DataSource is Parameters.Parameter prm ? new XAttribute("Parameter", prm.Name) : null))));
+            if (c is XRTable t) x.Add(Items("Rows", t.Rows.Select(Control)));
+            else if (c is XRTableRow r) x.Add(Items("Cells", r.Cells.Select(Control)));
+            if (c.Controls.Count > 0) x.Add(Items("Controls", c.Controls.Select(Control)));
             return x;
         }
 
+        static string F(float v) => v.ToString(Inv);
         static void Put(XElement x, object o, string name)
         {
             var p = o.GetType().GetProperty(name);
@@ -302,13 +305,13 @@ namespace DevExpress.XtraReports.UI
             string s;
             switch (v)
             {
-                case DXFont f: s = string.Join(";", f.Name, f.Size.ToString(CultureInfo.InvariantCulture), (int)f.Style, (int)f.Unit); break;
-                case DXMargins m: s = string.Join(";", new[] { m.Left, m.Right, m.Top, m.Bottom }.Select(z => z.ToString(CultureInfo.InvariantCulture))); break;
-                case PointFloat pf: s = pf.X.ToString(CultureInfo.InvariantCulture) + ";" + pf.Y.ToString(CultureInfo.InvariantCulture); break;
-                case SizeF sf: s = sf.Width.ToString(CultureInfo.InvariantCulture) + ";" + sf.Height.ToString(CultureInfo.InvariantCulture); break;
-                case PaddingInfo pi: s = string.Join(";", pi.Left, pi.Right, pi.Top, pi.Bottom, pi.Dpi.ToString(CultureInfo.InvariantCulture)); break;
-                case Color col: if (col.IsEmpty) return; s = col.ToArgb().ToString(CultureInfo.InvariantCulture); break;
-                case IConvertible conv: s = conv.ToString(CultureInfo.InvariantCulture); break;
+                case DXFont f: s = f.Name + ", " + F(f.Size) + (f.Unit == DXGraphicsUnit.Pixel ? "px" : "pt") + (f.Style != DXFontStyle.Regular ? ", style=" + f.Style.ToString().Replace(" ", "") : ""); break;
+                case DXMargins m: s = string.Join(", ", new[] { m.Left, m.Right, m.Top, m.Bottom }.Select(F)); break;
+                case PointFloat pf: s = F(pf.X) + "," + F(pf.Y); break;
+                case SizeF sf: s = F(sf.Width) + "," + F(sf.Height); break;
+                case PaddingInfo pi: s = string.Join(",", pi.Left, pi.Right, pi.Top, pi.Bottom, F(pi.Dpi)); break;
+                case Color col: if (col.IsEmpty) return; s = ColorTranslator.ToHtml(col); break;
+                case IConvertible conv: s = conv.ToString(Inv); break;
                 default: return;
             }
             x.Add(new XAttribute(name, s));
@@ -318,18 +321,32 @@ namespace DevExpress.XtraReports.UI
         {
             var p = o.GetType().GetProperty(a.Name.LocalName);
             if (p == null || !p.CanWrite) return;
-            var t = Nullable.GetUnderlyingType(p.PropertyType) ?? p.PropertyType; var s = a.Value; var sp = s.Split(';');
-            float F(int i) => float.Parse(sp[i], CultureInfo.InvariantCulture);
+            var t = Nullable.GetUnderlyingType(p.PropertyType) ?? p.PropertyType; var s = a.Value;
+            var sp = s.Split(new[] { ',', ';' }).Select(z => z.Trim()).ToArray();
+            float N(int i) => float.Parse(sp[i], Inv);
             object v;
-            if (t == typeof(DXFont)) v = new DXFont(sp[0], F(1), (DXFontStyle)int.Parse(sp[2]), (DXGraphicsUnit)int.Parse(sp[3]));
-            else if (t == typeof(DXMargins)) v = new DXMargins(F(0), F(1), F(2), F(3));
-            else if (t == typeof(PointFloat)) v = new PointFloat(F(0), F(1));
-            else if (t == typeof(SizeF)) v = new SizeF(F(0), F(1));
-            else if (t == typeof(PaddingInfo)) v = new PaddingInfo(F(0), F(1), F(2), F(3), F(4));
-            else if (t == typeof(Color)) v = Color.FromArgb(int.Parse(s, CultureInfo.InvariantCulture));
-            else if (t.IsEnum) v = Enum.Parse(t, s);
-            else if (t == typeof(string)) v = s;
-            else v = Convert.ChangeType(s, t, CultureInfo.InvariantCulture);
+            try
+            {
+                if (t == typeof(DXFont))
+                {
+                    var size = sp.Length > 1 ? sp[1] : "9.75pt";
+                    var style = DXFontStyle.Regular;
+                    foreach (var st in sp.Skip(2).Where(z => z.StartsWith("style=")).SelectMany(z => z.Substring(6).Split('|', ' ')))
+                        if (Enum.TryParse(st, out DXFontStyle one)) style |= one;
+                    bool px = size.EndsWith("px");
+                    v = new DXFont(sp[0], float.Parse(size.TrimEnd('p', 't', 'x'), Inv), style, px ? DXGraphicsUnit.Pixel : DXGraphicsUnit.Point);
+                }
+                else if (t == typeof(DXMargins)) v = new DXMargins(N(0), N(1), N(2), N(3));
+                else if (t == typeof(PointFloat)) v = new PointFloat(N(0), N(1));
+                else if (t == typeof(SizeF)) v = new SizeF(N(0), N(1));
+                else if (t == typeof(PaddingInfo)) v = new PaddingInfo(N(0), N(1), N(2), N(3), sp.Length > 4 ? N(4) : 100f);
+                else if (t == typeof(Color)) v = ColorTranslator.FromHtml(s.Contains(",") ? "#" + string.Concat(sp.Select(z => int.Parse(z).ToString("X2"))) : s);
+                else if (t.IsEnum) v = Enum.Parse(t, s.Replace(" ", "").Replace(",", "|").Split('|').Aggregate((x, y) => x + "," + y));
+                else if (t == typeof(string)) v = s;
+                else v = Convert.ChangeType(s, t, Inv);
+            }
+            catch (FormatException) { return; }
+            catch (ArgumentException) { return; }
             p.SetValue(o, v);
         }
 
@@ -337,58 +354,67 @@ namespace DevExpress.XtraReports.UI
         {
             var root = XDocument.Load(stream).Root;
             if (root == null) throw new InvalidDataException("Empty layout.");
-            foreach (var a in root.Attributes()) if (a.Name != "ControlType") Set(report, a);
+            foreach (var a in root.Attributes()) if (a.Name != "ControlType" && a.Name != "SerializerVersion" && a.Name != "Ref") Set(report, a);
             var old = report.Bands.ToList();
             report.Bands.Clear();
-            foreach (var bx in root.Element("Bands")?.Elements("Item") ?? Enumerable.Empty<XElement>())
+            foreach (var bx in ItemsOf(root, "Bands"))
             {
                 var name = (string)bx.Attribute("Name");
-                var type = FindType((string)bx.Attribute("ControlType"));
-                var band = old.FirstOrDefault(b => b.Name == name && b.GetType() == type) ?? (Band)Activator.CreateInstance(type ?? typeof(DetailBand));
+                var type = FindType((string)bx.Attribute("ControlType")) ?? typeof(DetailBand);
+                var band = old.FirstOrDefault(b => b.Name == name && b.GetType() == type) ?? (Band)Activator.CreateInstance(type);
                 band.Controls.Clear(); band.DataBindings.Clear();
-                Fill(band, bx);
                 report.Bands.Add(band);
+                Fill(band, bx);
             }
             var styles = root.Element("StyleSheet");
             if (styles != null)
             {
                 report.StyleSheet.Clear();
-                foreach (var sx in styles.Elements("Style")) { var st = new XRControlStyle(); foreach (var a in sx.Attributes()) Set(st, a); report.StyleSheet.Add(st); }
+                foreach (var sx in ItemsOf(root, "StyleSheet")) { var st = new XRControlStyle(); foreach (var a in sx.Attributes()) Set(st, a); report.StyleSheet.Add(st); }
             }
-            var pars = root.Element("Parameters");
-            if (pars != null)
-                foreach (var px in pars.Elements("Parameter"))
-                {
-                    var p = report.Parameters[(string)px.Attribute("Name")];
-                    if (p == null) { p = new Parameters.Parameter { Name = (string)px.Attribute("Name") }; report.Parameters.Add(p); }
-                    p.Type = Type.GetType((string)px.Attribute("Type") ?? "System.String") ?? typeof(string);
-                    p.Visible = (bool?)px.Attribute("Visible") ?? true;
-                    p.Description = (string)px.Attribute("Description") ?? "";
-                    var val = (string)px.Attribute("Value");
-                    if (val != null) try { p.Value = Convert.ChangeType(val, p.Type, CultureInfo.InvariantCulture); } catch (Exception) { p.Value = val; }
-                }
+            foreach (var px in ItemsOf(root, "Parameters"))
+            {
+                var p = report.Parameters[(string)px.Attribute("Name")];
+                if (p == null) { p = new Parameters.Parameter { Name = (string)px.Attribute("Name") }; report.Parameters.Add(p); }
+                p.Type = Type.GetType(((string)px.Attribute("Type") ?? "System.String").Split(',')[0]) ?? typeof(string);
+                p.Visible = (bool?)px.Attribute("Visible") ?? true;
+                p.Description = (string)px.Attribute("Description") ?? "";
+                var val = (string)px.Attribute("ValueInfo");
+                if (val != null) try { p.Value = Convert.ChangeType(val, p.Type, Inv); } catch (Exception) { p.Value = val; }
+            }
         }
 
-        static Type FindType(string fullName)
+        /// <summary>A control class by the name a layout gives ("XRLabel", a full name, or one with its assembly).</summary>
+        static Type FindType(string controlType)
         {
-            if (string.IsNullOrEmpty(fullName)) return null;
-            return typeof(XRControl).Assembly.GetType(fullName) ?? AppDomain.CurrentDomain.GetAssemblies().Select(a => a.GetType(fullName)).FirstOrDefault(t => t != null);
+            if (string.IsNullOrEmpty(controlType)) return null;
+            var name = controlType.Split(',')[0].Trim();
+            var asm = typeof(XRControl).Assembly;
+            return asm.GetType(name) ?? asm.GetType("DevExpress.XtraReports.UI." + name.Split('.').Last())
+                ?? AppDomain.CurrentDomain.GetAssemblies().Select(a => a.GetType(name)).FirstOrDefault(t => t != null);
         }
 
         static void Fill(XRControl c, XElement x)
         {
-            foreach (var a in x.Attributes()) if (a.Name != "ControlType" && a.Name != "Symbology") Set(c, a);
-            if (c is XRBarCode bc && (string)x.Attribute("Symbology") is string sym)
+            foreach (var a in x.Attributes()) if (a.Name != "ControlType" && a.Name != "Ref") Set(c, a);
+            var sym = x.Element("Symbology");
+            if (c is XRBarCode bc && sym != null)
             {
-                var st = typeof(XtraPrinting.BarCode.BarCodeGeneratorBase).Assembly.GetType("DevExpress.XtraPrinting.BarCode." + sym);
-                if (st != null) bc.Symbology = (XtraPrinting.BarCode.BarCodeGeneratorBase)Activator.CreateInstance(st);
+                var st = typeof(XtraPrinting.BarCode.BarCodeGeneratorBase).Assembly.GetType("DevExpress.XtraPrinting.BarCode." + ((string)sym.Attribute("Name") ?? "QRCodeGenerator").Split('.').Last());
+                if (st != null && !st.IsAbstract) bc.Symbology = (XtraPrinting.BarCode.BarCodeGeneratorBase)Activator.CreateInstance(st);
             }
-            foreach (var b in x.Element("DataBindings")?.Elements("Binding") ?? Enumerable.Empty<XElement>())
+            foreach (var b in ItemsOf(x, "DataBindings"))
             {
                 var prm = (string)b.Attribute("Parameter");
                 c.DataBindings.Add(new XRBinding((string)b.Attribute("PropertyName"), prm != null ? (object)(c.RootReport?.Parameters[prm]) : null, (string)b.Attribute("DataMember"), (string)b.Attribute("FormatString")));
             }
-            foreach (var kx in x.Element("Controls")?.Elements("Item") ?? Enumerable.Empty<XElement>())
+            // expression bindings of the form [Field] bind the property to that field
+            foreach (var e in ItemsOf(x, "ExpressionBindings"))
+            {
+                var m = Regex.Match((string)e.Attribute("Expression") ?? "", @"^\[([^\[\]]+)\]$");
+                if (m.Success) c.DataBindings.Add(new XRBinding((string)e.Attribute("PropertyName"), null, m.Groups[1].Value));
+            }
+            foreach (var kx in ItemsOf(x, "Rows").Concat(ItemsOf(x, "Cells")).Concat(ItemsOf(x, "Controls")))
             {
                 var kid = (XRControl)Activator.CreateInstance(FindType((string)kx.Attribute("ControlType")) ?? typeof(XRLabel));
                 if (c is XRTable t && kid is XRTableRow row) t.Rows.Add(row);
