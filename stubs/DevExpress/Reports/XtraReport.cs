@@ -400,3 +400,15 @@ namespace DevExpress.XtraReports.Configuration
         public UserDesignerOptions UserDesignerOptions { get; } = new UserDesignerOptions();
     }
 }
+
+namespace DevExpress.XtraReports.Security
+{
+    public enum ExecutionMode { Unrestricted, Deny }
+    /// <summary>Whether report scripts may run (this stand-in runs no report scripts at all).</summary>
+    public partial class ScriptPermissionManager
+    {
+        public ScriptPermissionManager(ExecutionMode mode) { ExecutionMode = mode; }
+        public static ScriptPermissionManager GlobalInstance { get; set; } = new ScriptPermissionManager(ExecutionMode.Unrestricted);
+        public ExecutionMode ExecutionMode { get; }
+    }
+}
