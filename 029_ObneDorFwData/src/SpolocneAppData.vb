@@ -118,6 +118,8 @@ Public Class SpolocneAppData
     ''' </summary>
     ''' <remarks></remarks>
     Public Melvavel As Boolean
+    ''' <summary>The build for the maker's own service desk: its administrators do not see the System menu.</summary>
+    Public Bukna As Boolean
 
     ''' <summary>
     ''' True ak sa pripojujem na databázu DemoTest.
@@ -226,6 +228,12 @@ Public Class SpolocneAppData
     ''' </summary>
     ''' <remarks></remarks>
     Public Pravnik As Boolean
+
+    ''' <summary>Switches of other customers' installations that the windows read (off unless set).</summary>
+    Public Bachorik As Boolean
+    Public Avecan As Boolean
+    Public Mipek As Boolean
+    Public FarbyLux As Boolean
 
     ''' <summary>
     ''' True ak sa pripojujem na databázu Dalteren.
