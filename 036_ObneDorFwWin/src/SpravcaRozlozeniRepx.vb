@@ -59,7 +59,7 @@ Public Class SpravcaRozlozeniRepx
                 End If
                 ' Preset definitions can be edited in the designer only in debug mode; every other
                 ' kind always can.
-                If AktualnyDefinicnySubor.typObjektu = Data.eTypDefSub.Prednastaveny Then
+                If AktualnyDefinicnySubor.typObjektu = eTypDefSub.Prednastaveny Then
                     If Systemove.IsDebugMode Then
                         PanelRepx.BarButtonNavrhar.Enabled = True
                     Else

@@ -11,4 +11,5 @@ Public Enum eTypDefSub
     Vlastny = Vlastne
     Prednastaveny = Defaultne
     Preddefinovany = Defaultne
+    Zakladny = Defaultne
 End Enum
