@@ -1,5 +1,5 @@
 // Stands in for the printing members of other suite classes that the report code calls: a grid view's
-// print document, a bar link's width, a look-and-feel's parent and the PDF viewer's menu manager.
+// print document, a look-and-feel's parent and the PDF viewer's menu manager.
 namespace DevExpress.XtraGrid.Views.Base
 {
     public partial class ColumnViewOptionsPrint { public bool AutoResetPrintDocument { get; set; } = true; }
@@ -10,14 +10,6 @@ namespace DevExpress.XtraGrid.Views.Grid
     {
         /// <summary>Forgets a print document built earlier; the next print builds it anew from the grid.</summary>
         public void ClearDocument() { }
-    }
-}
-namespace DevExpress.XtraBars
-{
-    public partial class LinkPersistInfo
-    {
-        public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string caption, bool beginGroup, bool mostRecentlyUsed, bool visible, int width)
-            : this(userDefine, item, caption, beginGroup, mostRecentlyUsed, visible, width, null, BarItemPaintStyle.Standard) { }
     }
 }
 namespace DevExpress.LookAndFeel
