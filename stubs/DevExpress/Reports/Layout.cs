@@ -254,7 +254,7 @@ namespace DevExpress.XtraReports.UI
     public static class RepxSerializer
     {
         static readonly string[] ReportProps = { "Name", "DisplayName", "DataMember", "PageWidth", "PageHeight", "PaperKind", "Landscape", "ReportUnit", "Dpi", "Version", "PrinterName", "FilterString", "Font", "Margins", "ScriptLanguage", "ScriptsSource", "DetailCountOnEmptyDataSource" };
-        static readonly HashSet<string> Skip = new HashSet<string> { "Parent", "RootReport", "Report", "Controls", "DataBindings", "StylePriority", "Site", "Container", "Tag", "BoundsF", "HeightF", "WidthF", "LeftF", "TopF", "Cells", "Rows", "Bands", "DataSource", "Parameters", "PrintingSystem", "Pages", "DataAdapter", "Image", "Symbology", "MultiColumn", "HierarchyPrintOptions", "ScriptReferences", "BinaryData", "Summary", "StyleSheet", "ReportPrintOptions", "ExportOptions", "CurrentRowIndex", "RowCount" };
+        static readonly HashSet<string> Skip = new HashSet<string> { "Parent", "RootReport", "Report", "Controls", "DataBindings", "StylePriority", "Site", "Container", "Tag", "BoundsF", "HeightF", "WidthF", "LeftF", "TopF", "Cells", "Rows", "Bands", "DataSource", "Parameters", "PrintingSystem", "Pages", "DataAdapter", "Image", "Symbology", "MultiColumn", "HierarchyPrintOptions", "ScriptReferences", "BinaryData", "Summary", "StyleSheet", "Scripts", "ReportPrintOptions", "ExportOptions", "CurrentRowIndex", "RowCount" };
         static readonly CultureInfo Inv = CultureInfo.InvariantCulture;
 
         static XElement Items(string name, IEnumerable<XElement> items)

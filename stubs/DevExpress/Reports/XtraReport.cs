@@ -38,6 +38,14 @@ namespace DevExpress.XtraReports.UI
         public bool UseBorderDashStyle { get; set; } = true;
     }
 
+    public partial class XRControlScripts
+    {
+        public string OnBeforePrint { get; set; } = "";
+        public string OnAfterPrint { get; set; } = "";
+        public string OnPrintOnPage { get; set; } = "";
+        public string OnDataSourceDemanded { get; set; } = "";
+    }
+
     /// <summary>Binds a property of a control (Text, ImageUrl...) to a data member of the row or to a parameter.</summary>
     public partial class XRBinding
     {
@@ -90,6 +98,8 @@ namespace DevExpress.XtraReports.UI
         public TextAlignment TextAlignment { get; set; } = TextAlignment.TopLeft;
         public StylePriority StylePriority { get; } = new StylePriority();
         public XRBindingCollection DataBindings { get; } = new XRBindingCollection();
+        /// <summary>Names of the report-script procedures for the control's events (kept; this stand-in runs no scripts).</summary>
+        public XRControlScripts Scripts { get; } = new XRControlScripts();
         public XRControlCollection Controls { get; }
         public bool Visible { get; set; } = true;
         public bool CanGrow { get; set; } = true;
