@@ -11,6 +11,7 @@ Public Enum EnumDefDir
     NastaveniaPouzivatela = 1
     ' Names other files of the program use for these members.
     Generel = Predvoleny
+    Docs = Predvoleny
 End Enum
 
 ''' <summary>
@@ -34,6 +35,7 @@ Public Class Cesty
         DC
         DefSaund
         Wcf
+        Reporty
     End Enum
 
     Private Shared _exe As String

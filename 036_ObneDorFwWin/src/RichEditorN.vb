@@ -146,7 +146,7 @@ Partial Public Class RichEditorN
                     Dim ro As RichEditControlOptionsBase = BRichEditControlBody.Options
                     Dim newOptions As DocumentSaveOptions = ro.DocumentSaveOptions
 
-                    newOptions.DefaultFormat = DocumentFormat.Rtf
+                    newOptions.DefaultFormat = DevExpress.XtraRichEdit.DocumentFormat.Rtf
                     newOptions.DefaultFileName = lFiSubor.FullName
                 Else
                     BRichEditControlBody.LoadDocument(lFiSubor.FullName)
@@ -162,7 +162,7 @@ Partial Public Class RichEditorN
                         Dim ro As RichEditControlOptionsBase = BRichEditControlPredmet.Options
                         Dim newOptions As DocumentSaveOptions = ro.DocumentSaveOptions
 
-                        newOptions.DefaultFormat = DocumentFormat.Rtf
+                        newOptions.DefaultFormat = DevExpress.XtraRichEdit.DocumentFormat.Rtf
                         newOptions.DefaultFileName = lFiPredmet.FullName
 
                     Else

@@ -11,4 +11,5 @@ Public Enum eTypDefSub
     Vlastny = Vlastne
     Prednastaveny = Defaultne
     Preddefinovany = Defaultne
+    Designer = Defaultne
 End Enum
