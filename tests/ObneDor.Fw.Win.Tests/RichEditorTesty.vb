@@ -57,7 +57,9 @@ Public Class RichEditorTesty
                              f.Show()
                              Application.DoEvents()
                              Assert.Contains("Vážený " & p.AppData.AktualnyUzivatel.LoginMeno & ",", f.BRichEditControl1.Text)
-                             Assert.Contains("«LoginMeno»", f.BRichEditControl1.RtfText.Replace("\'ab", "«").Replace("\'bb", "»").Replace("\'AB", "«").Replace("\'BB", "»"))
+                             Dim prepni As New DevExpress.XtraRichEdit.Commands.ToggleViewMergedDataCommand(f.BRichEditControl1)
+                             prepni.ForceExecute(prepni.CreateDefaultCommandUIState())
+                             Assert.Contains("Vážený «LoginMeno»,", f.BRichEditControl1.Text)
                              Assert.False(f.BRichEditControl1.Modified)
                              f.Close()
                          End Using
