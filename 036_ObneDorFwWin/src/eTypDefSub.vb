@@ -12,4 +12,5 @@ Public Enum eTypDefSub
     Prednastaveny = Defaultne
     Preddefinovany = Defaultne
     Zakladny = Defaultne
+    Designer = Defaultne
 End Enum
