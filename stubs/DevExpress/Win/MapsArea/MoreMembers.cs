@@ -5,11 +5,6 @@ using System.Windows.Forms;
 
 namespace DevExpress.XtraBars
 {
-    public partial class LinkPersistInfo
-    {
-        public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string caption, bool beginGroup, bool mostRecentlyUsed, bool visible, int width)
-        { UserDefine = userDefine; Item = item; UserCaption = caption; BeginGroup = beginGroup; Visible = visible; UserWidth = width; }
-    }
     public partial class BarCheckItem
     {
         /// <summary>The checked state as the designer binds it: the same as Checked.</summary>
