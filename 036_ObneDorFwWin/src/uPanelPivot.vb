@@ -627,7 +627,7 @@ Public Class uPanelPivot
     End Sub
 
     Private Sub ZmenaRozlozenia(value As Boolean)
-        Dim pform As Control = ParentForm
+        Dim pform As System.Windows.Forms.Control = ParentForm
         If TypeOf pform Is bXtraForm Then
             CType(pform, bXtraForm).MenilRozlozenie()
         Else
