@@ -15,5 +15,16 @@ Public Enum eTypJazyka
     Slovensky = SK
     Anglicky = EN
     Nedefinované = XX
+    ' The name part 036 (ObneDor.Fw.Win) uses for no language chosen.
+    Nic = XX
     Ostatny = 6
+    ' Names other files of the program use for these members.
+    Cesky = CZ
+    Nemecky = DE
+    Ruski = RU
+    Ziadny = XX
+    Angličtina = EN
+    Primarny = SK
+    Sekundarny = EN
+    Predvolena = SK
 End Enum

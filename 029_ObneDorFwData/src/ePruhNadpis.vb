@@ -14,4 +14,11 @@ Public Enum ePruhNadpis
     <System.ComponentModel.Description("Zobrazovať (farebne odlíšený po agendách)")>
     <DescriptionEN("Visible (color-coded agendas)")>
     ZobrazovaťFarbyPoAgendách = 3
+    ' Names other files of the program use for these members.
+    Nie = Nezobrazovať
+    Nezobrazovat = Nezobrazovať
+    Jednoduchy = ZobrazovaťJednofarebný
+    FarbyAplikacie = ZobrazovaťFarbyPoModuloch
+    ' The name part 036 uses for the plain (one-colour) title bar.
+    Standardny = 1
 End Enum
