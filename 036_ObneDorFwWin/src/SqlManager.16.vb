@@ -17,7 +17,7 @@ Partial Class SqlManager
         ' share one panel.
         If panel Is Nothing OrElse panel.Bezi Then Exit Sub
 
-        If nastrojeDb.Engine = eSQLEngineType.FF Then
+        If nastrojeDb.Engine = eSQLEngineType.MySQL Then
             ImportSqlKlik(sender, e)
         ElseIf nastrojeDb.Engine = eSQLEngineType.MSSQL Then
             Dim backupPath As String = ""
