@@ -49,7 +49,7 @@ namespace DevExpress.XtraVerticalGrid
                 Rows.Clear();
                 if (props != null)
                     foreach (PropertyDescriptor p in props)
-                        Rows.Add(new Rows.EditorRow(p.Name) { Properties = { Caption = p.DisplayName, RowType = p.PropertyType, ReadOnly = p.IsReadOnly } });
+                        Rows.Add(new Rows.EditorRow(p.Name) { Grid = this, Properties = { Caption = p.DisplayName, RowType = p.PropertyType, ReadOnly = p.IsReadOnly } });
                 Fill();
             }
         }
@@ -61,7 +61,28 @@ namespace DevExpress.XtraVerticalGrid
         }
         public int FocusedRecord => dgv.CurrentCell == null ? -1 : dgv.CurrentCell.ColumnIndex - 1;
 
-        List<Rows.BaseRow> ShownRows() => Rows.Where(r => r.Visible).ToList();
+        /// <summary>The visible rows in display order, children after their parent.</summary>
+        List<Rows.BaseRow> ShownRows() { var l = new List<Rows.BaseRow>(); void Add(IEnumerable<Rows.BaseRow> rs) { foreach (var r in rs.Where(x => x.Visible)) { l.Add(r); Add(r.ChildRows); } } Add(Rows); return l; }
+        /// <summary>The row of the field, searched through all levels.</summary>
+        public Rows.BaseRow GetRowByFieldName(string fieldName) => All(Rows).FirstOrDefault(r => string.Equals(r.Properties.FieldName, fieldName, StringComparison.OrdinalIgnoreCase));
+        static IEnumerable<Rows.BaseRow> All(IEnumerable<Rows.BaseRow> rs) => rs.SelectMany(r => new[] { r }.Concat(All(r.ChildRows)));
+        /// <summary>The top-level rows.</summary>
+        public RowCollection NotFixedRows => Rows;
+        /// <summary>Moves the row under dest (before: as its first child, else as its last).</summary>
+        public void MoveRow(Rows.BaseRow row, Rows.BaseRow dest, bool before)
+        {
+            if (row == null || dest == null || row == dest || All(row.ChildRows).Contains(dest)) return;
+            Remove(row);
+            if (before) dest.ChildRows.Insert(0, row); else dest.ChildRows.Add(row);
+            row.Grid = this;
+            Fill();
+        }
+        internal void Remove(Rows.BaseRow row)
+        {
+            if (!Rows.Remove(row)) foreach (var p in All(Rows).ToList()) if (p.ChildRows.Remove(row)) break;
+            Fill();
+        }
+        public ImageList ImageList { get; set; }
         Rows.BaseRow RowAt(int i) { var l = ShownRows(); return i >= 0 && i < l.Count ? l[i] : null; }
         PropertyDescriptor Prop(Rows.BaseRow row) => props?.Find(row?.Properties.FieldName ?? "", true);
 
@@ -137,6 +158,7 @@ namespace DevExpress.XtraVerticalGrid
 
         public partial class RowCollection : List<Rows.BaseRow>
         {
+            public RowCollection() { }
             public new void AddRange(IEnumerable<Rows.BaseRow> rows) => base.AddRange(rows);
         }
     }
@@ -145,6 +167,8 @@ namespace DevExpress.XtraVerticalGrid
     {
         object selectedObject;
         public object SelectedObject { get => selectedObject; set { selectedObject = value; DataSource = value == null ? null : new[] { value }; } }
+        /// <summary>Builds the rows again from the selected object's properties.</summary>
+        public void RetrieveFields() => SelectedObject = selectedObject;
     }
 }
 
@@ -156,12 +180,17 @@ namespace DevExpress.XtraVerticalGrid.Rows
         public string Caption { get; set; }
         public Type RowType { get; set; } = typeof(object);
         public RepositoryItem RowEdit { get; set; }
+        public int ImageIndex { get; set; } = -1;
         public bool ReadOnly { get; set; }
         public object Value { get; set; }
     }
-    public partial class BaseRow
+    public partial class BaseRow : IDisposable
     {
         public RowProperties Properties { get; } = new RowProperties();
+        public VGridControl.RowCollection ChildRows { get; } = new VGridControl.RowCollection();
+        internal VGridControl Grid;
+        /// <summary>Takes the row out of its grid.</summary>
+        public void Dispose() => Grid?.Remove(this);
         public bool Visible { get; set; } = true;
         public string Name { get; set; }
     }
@@ -170,7 +199,11 @@ namespace DevExpress.XtraVerticalGrid.Rows
         public EditorRow() { }
         public EditorRow(string fieldName) { Properties.FieldName = fieldName; }
     }
-    public partial class CategoryRow : BaseRow { }
+    public partial class CategoryRow : BaseRow
+    {
+        public CategoryRow() { }
+        public CategoryRow(string caption) { Properties.Caption = caption; Name = caption; }
+    }
 }
 
 namespace DevExpress.XtraVerticalGrid.Events
