@@ -88,7 +88,7 @@ Public Module Systemove
     ''' Spustí program. pCakat čaká na jeho koniec, pSkryto ho spustí bez okna; argumenty sa
     ''' spoja medzerou. Vráti kód ukončenia (pri čakaní), inak 0.
     ''' </summary>
-    Public Function Spust(ByVal pSubor As String, ByVal pStyl As ProcessWindowStyle, ByVal pCakat As Boolean, ByVal pSkryto As Boolean, Optional ByVal pArgumenty As String() = Nothing) As Integer
+    Public Function Spust(ByVal pSubor As String, ByVal pStyl As ProcessWindowStyle, ByVal pCakat As Boolean, ByVal pSkryto As Boolean, ByVal ParamArray pArgumenty As String()) As Integer
         Dim info As New ProcessStartInfo(pSubor) With {
             .WindowStyle = If(pSkryto, ProcessWindowStyle.Hidden, pStyl),
             .CreateNoWindow = pSkryto,
@@ -101,6 +101,21 @@ Public Module Systemove
             Return proces.ExitCode
         End If
         Return 0
+    End Function
+
+    ''' <summary> Vytvorí kľúč HKCU\Software\ObneDor, ak ešte neexistuje. </summary>
+    Public Sub InitRegistryObneDor()
+        Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\ObneDor").Dispose()
+    End Sub
+
+    ''' <summary> Kľúč HKCU\Software\ObneDor otvorený na zápis (chýbajúci sa vytvorí). </summary>
+    Public Function RegKeyObneDor() As Microsoft.Win32.RegistryKey
+        Return Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\ObneDor")
+    End Function
+
+    ''' <summary> Úplná cesta k súboru; mapované sieťové jednotky tu nie sú, cesta ostáva miestna. </summary>
+    Public Function VratCestuUNC(ByVal pCesta As String) As String
+        Return Path.GetFullPath(pCesta)
     End Function
 
     ''' <summary> Uvoľní nepoužívanú pamäť (zber odpadu). </summary>

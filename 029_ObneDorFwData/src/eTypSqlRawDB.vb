@@ -7,4 +7,5 @@ Public Enum eTypSqlRawDB
     FBSql = 2
     MSSql = 3
     PostgreSql = 4
+    OracleSql = 5
 End Enum

@@ -216,7 +216,7 @@ Public Class uPanelGridAuditLog
         ' This local variable hides the Archiv field within this method.
         Dim Archiv As ArchivaciaAuditLog = New ArchivaciaAuditLog(oAplikaciaData, datum)
         AddHandler Archiv.Priebeh, AddressOf AplikaciaWin.AktualizujProgress
-        Archiv.Archivuj()
+        Archiv.Archivuj(Nothing)
         RemoveHandler Archiv.Priebeh, AddressOf AplikaciaWin.AktualizujProgress
 
         If Archiv.ChybovaSprava.IsNotEmpty Then
