@@ -8,4 +8,8 @@ Public Enum ePushPinFarba
     Modra = 3
     Zelena = 4
     Zlta = 5
+    Standard = [Default]
+    Normalna = [Default]
+    Bezna = [Default]
+    Oranzova = 6
 End Enum
