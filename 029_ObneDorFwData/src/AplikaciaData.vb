@@ -1394,7 +1394,7 @@ Partial Public Class AplikaciaData
 	''' <summary>
 	''' Vráti názov tabulky podľa typu pre jednotné alebo množné číslo. <seealso cref="NazovTabulkyAttribute"/>
 	''' </summary>
-	Public Function NazovTabulky(uow As UnitOfWorkSun, Typ As Type, TypSlova As eTypSlova) As String
+	Public Function NazovTabulky(uow As UnitOfWorkSun, Typ As Type, Optional TypSlova As eTypSlova = eTypSlova.Jednotné) As String
 		Return NazovTabulky_(uow, Typ, TypSlova).Replace("_", " ")
 	End Function
 

@@ -179,7 +179,7 @@ Public Class GridAuditLog
 
     Private Sub GridAuditLog_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyData = Keys.Escape Then
-            If Me.Info.Yn({"Zatvoriť?"}) Then
+            If Info.Yn({"Zatvoriť?"}) Then
                 Me.Close()
             End If
         End If

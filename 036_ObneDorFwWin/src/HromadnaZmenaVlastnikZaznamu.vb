@@ -14,7 +14,7 @@ Public Class HromadnaZmenaVlastnikZaznamu
 
         UcZmenaLookUpStav.bLabel.Text = My.Resources.Vlastnik_zaznamu
         UcZmenaLookUpStav.Member = "VlastnikZaznamu"
-        BindXpoLookup(UcZmenaLookUpStav.bLookUp, tUzivatel.Fields.LoginMeno.PropertyName, XpColPlatniUzivatelia(Panel.Uow, Nothing), "VlastnikZaznamu!", {tUzivatel.Fields.LoginMeno.PropertyName}, Nothing, 0)
+        BindXpoLookup(UcZmenaLookUpStav.bLookUp, tUzivatel.Fields.LoginMeno.PropertyName, DataSpolFun.XpColPlatniUzivatelia(Panel.Uow, Nothing), "VlastnikZaznamu!", {tUzivatel.Fields.LoginMeno.PropertyName}, Nothing, 0)
     End Sub
 
     Private Sub HromadnaZmenaVlastnikZaznamu_Load(sender As Object, e As EventArgs) Handles Me.Load

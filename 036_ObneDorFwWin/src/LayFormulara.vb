@@ -1048,9 +1048,9 @@ Public Class LayFormulara
         ''' <remarks></remarks>
         Private Function PreverPoziciuOkna(ByRef lTop As Integer, ByRef lLeft As Integer, ByRef lHeight As Integer, ByRef lWidth As Integer) As Boolean
             'cela plocha vsetkych screen
-            Dim TotalRectangle As Drawing.Rectangle
+            Dim TotalRectangle As System.Drawing.Rectangle
             'Pozicia okna
-            Dim WinRectangle As New Drawing.Rectangle(lLeft, lTop, lWidth, lHeight)
+            Dim WinRectangle As New System.Drawing.Rectangle(lLeft, lTop, lWidth, lHeight)
             Dim PrekresleneRozsahy As Boolean = False
 
             ' The virtual desktop is modelled as a rectangle anchored at 0,0. Its width is the
@@ -1073,7 +1073,7 @@ Public Class LayFormulara
                     End If
                 End If
             Next
-            TotalRectangle = New Drawing.Rectangle(0, 0, TotalWidth, TotalHeight)
+            TotalRectangle = New System.Drawing.Rectangle(0, 0, TotalWidth, TotalHeight)
             If TotalRectangle.Contains(WinRectangle) Then
                 ' v ploche viacerich monitorov
                 PrekresleneRozsahy = True
@@ -1109,7 +1109,7 @@ Public Class LayFormulara
                     End If
                 End If
                 PrekresleneRozsahy = True
-                WinRectangle = New Drawing.Rectangle(lLeft, lTop, lWidth, lHeight)
+                WinRectangle = New System.Drawing.Rectangle(lLeft, lTop, lWidth, lHeight)
 
                 ' The result is False only if the window still does not fit after clamping.
                 ' The caller then applies neither the position nor the size.

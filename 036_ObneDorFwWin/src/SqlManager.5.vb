@@ -52,8 +52,8 @@ Partial Public Class SqlManager
 			Controls.Add(hlavnyLayout)
 			Me.Name = "SqlImportDialog"
 			Me.Text = "Import SQL súboru"
-			Me.ClientSize = New Drawing.Size(680, 290)
-			Me.MinimumSize = New Drawing.Size(620, 330)
+			Me.ClientSize = New System.Drawing.Size(680, 290)
+			Me.MinimumSize = New System.Drawing.Size(620, 330)
 			Me.AcceptButton = btnImport
 			Me.CancelButton = btnZavriet
 		End Sub

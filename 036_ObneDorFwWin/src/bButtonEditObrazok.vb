@@ -58,7 +58,7 @@ Public Class bButtonEditObrazok
                                                     "Všetky súbory (*.*)|*.*"
         }
 
-        If IsEmpty(DefaultCesta) Then
+        If DefaultCesta.IsEmpty() Then
             lOpenFileDialog.RestoreDirectory = True
         Else
             lOpenFileDialog.InitialDirectory = DefaultCesta
@@ -75,7 +75,7 @@ Public Class bButtonEditObrazok
     End Sub
 
     Private Sub ZmenaCesty(pCesta As String)
-        If IsEmpty(DefaultCesta) Then
+        If DefaultCesta.IsEmpty() Then
             Text = pCesta
 
         Else
@@ -108,13 +108,13 @@ Public Class bButtonEditObrazok
 
     Public Overridable Sub KlikNaNahlad()
         ' An empty path shows no preview.
-        If IsEmpty(Text) Then Exit Sub
+        If Text.IsEmpty() Then Exit Sub
 
         Dim oButtonEditPickNahlad As ButtonEditObrazokNahlad
         Dim lfrmVyber As bXtraForm
         Dim lGetPath As String
 
-        If IsEmpty(DefaultCesta) Then
+        If DefaultCesta.IsEmpty() Then
             lGetPath = Text
         Else
             ' Path.Combine returns Text unchanged when it is rooted, so full paths stored for

@@ -48,7 +48,7 @@ Public Class OtvorPrilohu
         Dim lSubor = SuborPrilohy(lPriloha)
         If String.IsNullOrEmpty(lSubor) Then Exit Sub
         If Not File.Exists(lSubor) AndAlso Not Directory.Exists(lSubor) Then
-            Info.Chyba(String.Format("Súbor {0} neexistuje.", lSubor))
+            Info.Vystraha(String.Format("Súbor {0} neexistuje.", lSubor))
             Exit Sub
         End If
         Dim lInfo As New ProcessStartInfo(lSubor) With {.UseShellExecute = True}

@@ -4,6 +4,11 @@ using System.IO;
 
 namespace DevExpress.XtraEditors
 {
+    /// <summary>A panel of a SplitContainerControl (the stand-in's panels are Windows Forms SplitterPanels).</summary>
+    public partial class SplitGroupPanel : System.Windows.Forms.Panel { }
+}
+namespace DevExpress.XtraGrid
+{
     /// <summary>One button of a data navigator; the stand-in's navigator keeps what is set.</summary>
     public partial class NavigatorButton { public bool Visible { get; set; } = true; public bool Enabled { get; set; } = true; public string Hint { get; set; } }
     public partial class NavigatorButtons
@@ -25,7 +30,27 @@ namespace DevExpress.XtraGrid.Columns
         string customizationSearchCaption;
         /// <summary>The caption the column chooser searches by; the column's caption when none is set.</summary>
         public string CustomizationSearchCaption { get => string.IsNullOrEmpty(customizationSearchCaption) ? Caption : customizationSearchCaption; set => customizationSearchCaption = value; }
+        public Views.Base.ShowButtonModeEnum ShowButtonMode { get; set; }
     }
+}
+namespace DevExpress.XtraTreeList
+{
+    public partial class TreeList
+    {
+        /// <summary>The visible column at the index, Nothing outside them.</summary>
+        public Columns.TreeListColumn GetColumnByVisibleIndex(int index) { var v = VisibleColumns; return index >= 0 && index < v.Count ? v[index] : null; }
+    }
+}
+namespace DevExpress.XtraTreeList.Columns
+{
+    /// <summary>What the auto-filter row holds for a column.</summary>
+    public partial class TreeListColumnFilterInfo { public object AutoFilterRowValue { get; set; } }
+    public partial class TreeListColumn { public TreeListColumnFilterInfo FilterInfo { get; } = new TreeListColumnFilterInfo(); }
+}
+namespace DevExpress.DataAccess.UI.ExpressionEditor
+{
+    /// <summary>The expression editor window: the expression the user wrote.</summary>
+    public partial class ExpressionEditorView : System.Windows.Forms.Form { public string ExpressionString { get; set; } }
 }
 namespace DevExpress.XtraBars
 {
