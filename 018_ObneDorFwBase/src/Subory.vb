@@ -142,4 +142,21 @@ Public Module Subory
         Dim verzia = FileVersionInfo.GetVersionInfo(cesta).FileVersion
         Return String.Format("{0} {1:dd.MM.yyyy HH:mm}", verzia, File.GetLastWriteTime(cesta))
     End Function
+    ''' <summary> Ako sa dá do súboru zapisovať (pre zámky zdrojového riadenia); mená sú tie, ktoré používa 036. </summary>
+    Public Enum eTypReadOnly
+        nazapisovanie = 0
+        JeReadOnly = 1
+        readonly_ = 1
+        [ReadOnly] = 1
+        Neexistuje = 2
+        nefunguje = 2
+    End Enum
+
+    ''' <summary> Súbor neexistuje, je len na čítanie, alebo sa doň dá zapisovať. </summary>
+    Public Function JeSuborReadOnly(ByVal pSubor As String) As eTypReadOnly
+        If String.IsNullOrEmpty(pSubor) OrElse Not File.Exists(pSubor) Then Return eTypReadOnly.Neexistuje
+        If (File.GetAttributes(pSubor) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then Return eTypReadOnly.JeReadOnly
+        Return eTypReadOnly.nazapisovanie
+    End Function
+
 End Module

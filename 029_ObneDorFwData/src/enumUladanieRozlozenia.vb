@@ -10,5 +10,12 @@ Public Enum enumUladanieRozlozenia
     Ukladať_s_otázkou = 1
     <DescriptionEN("Don't save")>
     Neukladať = 2
+    ' Names the layout managers of 036 use: save on close (always), ask first, only when saved from the menu.
+    UkladatNaZavretie = 0
+    VzdyUlozit = 0
+    UkladatNaSpytanie = 1
+    ZobrazovatDotazaOpytaj = 1
+    UkladatNaMnozstveKrokov = 2
+    NezobrazovatDotaznik = 2
 
 End Enum
