@@ -11,6 +11,11 @@ Public Enum EnumDefDir
     NastaveniaPouzivatela = 1
     ' Names other files of the program use for these members.
     Generel = Predvoleny
+    Standard = Predvoleny
+    SpecDir = Predvoleny
+    Wcf = Predvoleny
+    Server = GlobalnyAdresar
+    Local = LokalnyAdresar
 End Enum
 
 ''' <summary>
@@ -34,6 +39,7 @@ Public Class Cesty
         DC
         DefSaund
         Wcf
+        Other
     End Enum
 
     Private Shared _exe As String
