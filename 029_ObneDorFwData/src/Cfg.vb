@@ -12,6 +12,8 @@ Public Class Cfg
     Public Property OperationLang As Integer = 0
     ''' <summary>Directory of the data environments; empty means the program directory.</summary>
     Public Property CestaDatoveProstredia As String = String.Empty
+    ''' <summary>Folder of the old (VFP) program's data, offered when its environments are imported.</summary>
+    Public Property DatoveProstrediaVFP As String = String.Empty
     Public Property TimeoutNasobok As Integer = 0
     Public Property TimeOut As Integer = 0
     ''' <summary>Address of the monitor web service (licences, update and error reports); empty keeps the built-in one.</summary>

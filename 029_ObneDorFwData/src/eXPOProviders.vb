@@ -12,6 +12,9 @@ Public Enum eXPOProviders
     FirebirdEmbed = 8
     Firebird = 9
     SQLite = 10
+    ' Names the import of VFP environments (036) uses.
+    MSSqlServer2012 = MSSQL
+    Fb = Firebird
     ' Names part 036 (ObneDor.Fw.Win) uses for the same providers; VFP and ODBC have no provider here.
     Access = 1
     Access2007 = 1
