@@ -1608,6 +1608,9 @@ Partial Public Class AplikaciaData
 		Update = 1
 		Upgrade = 2
 		Beta = 3
+		' Names the web update check (036 AktualizaciaZWebu) uses: a newer build within this upgrade, or the next upgrade.
+		VtomtoUpgrade = Update
+		VNajblizsomUpgrade = Upgrade
 	End Enum
 
 
