@@ -61,4 +61,11 @@ Public Class Graficke
         Return bmp
     End Function
 
+
+    ''' <summary> Obrázok zo súboru; súbor ostane voľný (obrázok sa skopíruje do pamäte). </summary>
+    Public Shared Function ImageFromFile(ByVal pSubor As String) As Image
+        Using fs As New IO.FileStream(pSubor, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite), obr As Image = Image.FromStream(fs)
+            Return New Bitmap(obr)
+        End Using
+    End Function
 End Class

@@ -159,4 +159,32 @@ Public Module Subory
         Return eTypReadOnly.nazapisovanie
     End Function
 
+    ''' <summary> Názov súboru, v ktorom je každý nepoužiteľný znak nahradený znakom pNahrada. </summary>
+    Public Function VratKorektnyNazovSuboru(ByVal pNazov As String, ByVal pNahrada As Char) As String
+        If String.IsNullOrEmpty(pNazov) Then Return pNazov
+        Dim zlé = Path.GetInvalidFileNameChars()
+        Return New String(pNazov.Select(Function(c) If(zlé.Contains(c), pNahrada, c)).ToArray())
+    End Function
+
+    ''' <summary>
+    ''' Ikona druhu súboru (16×16) podľa prípony: list papiera s jej prvým písmenom (asociované
+    ''' ikony systému tu nie sú); priečinok bez prípony.
+    ''' </summary>
+    Public Function TypSuboruIkona(ByVal pPripona As String) As Image
+        Dim bmp As New Bitmap(16, 16)
+        Using g = Graphics.FromImage(bmp)
+            Dim znak = If(pPripona, "").TrimStart("."c)
+            If znak.Length = 0 Then
+                g.FillRectangle(Brushes.Goldenrod, 1, 4, 14, 10)
+            Else
+                g.FillRectangle(Brushes.White, 2, 1, 12, 14)
+                g.DrawRectangle(Pens.Gray, 2, 1, 11, 13)
+                Using f As New Font(FontFamily.GenericSansSerif, 6.5F)
+                    g.DrawString(znak.Substring(0, 1).ToUpperInvariant(), f, Brushes.SteelBlue, 3, 3)
+                End Using
+            End If
+        End Using
+        Return bmp
+    End Function
+
 End Module
