@@ -12,6 +12,11 @@ Public Enum EnumDefDir
     ' Names other files of the program use for these members.
     Generel = Predvoleny
     Docs = Predvoleny
+    Standard = Predvoleny
+    SpecDir = Predvoleny
+    Wcf = Predvoleny
+    Server = GlobalnyAdresar
+    Local = LokalnyAdresar
 End Enum
 
 ''' <summary>
@@ -36,6 +41,7 @@ Public Class Cesty
         DefSaund
         Wcf
         Reporty
+        Other
     End Enum
 
     Private Shared _exe As String
