@@ -9,6 +9,8 @@ Public Enum EnumDefDir
     Usr = 1
     LokalnyAdresar = 1
     NastaveniaPouzivatela = 1
+    ' The name Info.VyberDirDef starts from before the user picks (the default).
+    Pl = 0
 End Enum
 
 ''' <summary>

@@ -41,7 +41,7 @@ Public Class GridDatoveProstredia
 
         Me.UPanelGridDatoveProstredia1.oSpravaDatovehoProstredia = Me.oSpravaDatovehoProstredia
 
-        Me.UPanelGridDatoveProstredia1.InitAsParent(Me.DatoveProstredia, GetType(EditDatoveProstredie), Me.AplikaciaWin, False)
+        Me.UPanelGridDatoveProstredia1.InitAsParent(Me.DatoveProstredia, GetType(EditDatoveProstredieN), Me.AplikaciaWin, False)
 
         Me.UPanelGridDatoveProstredia1.GridView.Columns("XpoProvider").AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
     End Sub

@@ -133,7 +133,7 @@ Public Class bImageComboBoxEdit
     ''' Removes at most one item per enum; leaving the loop right after Remove avoids continuing
     ''' to enumerate a changed collection.
     ''' </summary>
-    Public Sub OdstranItem(ByVal zoznamEnum() As [Enum])
+    Public Sub OdstranItem(ByVal ParamArray zoznamEnum() As [Enum])
         Dim itemy As DevExpress.XtraEditors.Controls.ImageComboBoxItemCollection
 
         If Not zoznamEnum Is Nothing Then

@@ -536,7 +536,7 @@ namespace DevExpress.XtraBars
         public Control BarControl => strip;
         ToolStrip strip;
         public ToolStrip Strip => strip;
-        public void AddItem(BarItem item) => ItemLinks.Add(item);
+        public BarItemLink AddItem(BarItem item) => ItemLinks.Add(item);
         public BarItemLink AddItem2(BarItem item) => ItemLinks.Add(item);
         public void AddItems(BarItem[] items) { foreach (var i in items) ItemLinks.Add(i); }
         public BarItemLink InsertItem(BarItemLink before, BarItem item) => ItemLinks.Insert(before, item);
