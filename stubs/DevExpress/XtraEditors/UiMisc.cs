@@ -133,14 +133,13 @@ namespace DevExpress.Skins
         public Color GetBackColor() => BackColor;
         public Color GetForeColor() => ForeColor;
     }
-    public enum SkinImageState { Normal, Hot, Pressed, Disabled, Selected }
     public enum SkinProductId { Common, Editors, Grid, Bars, Ribbon, Docking, Tab, Navigation, Layout, Form }
     public partial class SkinElement
     {
         public string ElementName { get; set; }
         public SkinColor Color { get; } = new SkinColor();
         public SkinProperties Properties { get; } = new SkinProperties();
-        public object Image { get; set; }
+        public object Image { get; set; } = new SkinImage();
         public object Glyph { get; set; }
         public System.Drawing.Size Size { get; set; }
     }

@@ -238,3 +238,20 @@ namespace DevExpress.XtraNavBar
 {
     public partial class NavBarControl { public string PaintStyleName { get; set; } = "Default"; }
 }
+namespace DevExpress.Skins
+{
+    /// <summary>A skin element's image strip (ImageCount states stacked vertically); it can be saved and put back.</summary>
+    public partial class SkinImage
+    {
+        public Image ImageCore { get; set; } = new Bitmap(16, 16);
+        public int ImageCount { get; set; } = 1;
+        public SkinImageState SaveImage() => new SkinImageState { Image = (Image)ImageCore.Clone(), ImageCount = ImageCount };
+        public void RestoreImage(SkinImageState state) { if (state == null) return; ImageCore = (Image)state.Image.Clone(); ImageCount = state.ImageCount; }
+    }
+    /// <summary>A saved copy of a skin image.</summary>
+    public partial class SkinImageState
+    {
+        public Image Image { get; set; }
+        public int ImageCount { get; set; }
+    }
+}
