@@ -18,4 +18,13 @@ Public Enum eTypJazyka
     ' The name part 036 (ObneDor.Fw.Win) uses for no language chosen.
     Nic = XX
     Ostatny = 6
+    ' Names other files of the program use for these members.
+    Cesky = CZ
+    Nemecky = DE
+    Ruski = RU
+    Ziadny = XX
+    Angličtina = EN
+    Primarny = SK
+    Sekundarny = EN
+    Predvolena = SK
 End Enum

@@ -24,6 +24,11 @@ Public Enum eTypVyberu
 
     ' The name part 036 (ObneDor.Fw.Win) uses for the records marked with 'X'.
     Oznacene = 1
+    ' Names other files of the program use for these members.
+    OZNACENEV = Vybrané_symbolom_V
+    VsetkyVgride = Vsetky_zaznamy
+    len_X = Vybrané_symbolom_X
+    Vsetko = Vsetky_zaznamy
     ' Names part 036 uses in its record-selection dialog.
     Aktualne_vybrany_riadok = 0
     Vybrane_riadky_dataTAG_X = 1

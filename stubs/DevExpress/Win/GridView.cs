@@ -74,10 +74,11 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridGroupSummaryItem(SummaryItemType type, string fieldName, GridColumn showInColumn, string displayFormat) : base(type, fieldName, displayFormat) { ShowInGroupColumnFooter = showInColumn; }
         public GridColumn ShowInGroupColumnFooter { get; set; }
     }
-    public partial class GridGroupSummaryItemCollection : List<GridGroupSummaryItem>
+    public partial class GridGroupSummaryItemCollection : List<GridSummaryItem>
     {
         public GridGroupSummaryItem Add(SummaryItemType type, string fieldName, GridColumn showInColumn, string displayFormat) { var s = new GridGroupSummaryItem(type, fieldName, showInColumn, displayFormat); Add(s); return s; }
         public GridGroupSummaryItem Add(SummaryItemType type, string fieldName, GridColumn showInColumn) => Add(type, fieldName, showInColumn, "");
+        public GridGroupSummaryItem Add(SummaryItemType type, string fieldName) => Add(type, fieldName, null, "");
         public void AddRange(GridGroupSummaryItem[] items) => base.AddRange(items);
     }
     public partial class RowCellStyleEventArgs : EventArgs
@@ -415,7 +416,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridHitInfo CalcHitInfo(int x, int y) => CalcHitInfo(new Point(x, y));
         public BaseViewInfo GetViewInfo() => new ViewInfo.GridViewInfo(this);
         public override void MakeRowVisible(int rowHandle, bool invalidate) { var d = Dgv; if (d != null && rowHandle >= 0 && rowHandle < d.RowCount) try { d.FirstDisplayedScrollingRowIndex = rowHandle; } catch { } }
-        public bool IsRowVisible(int rowHandle) => IsValidRowHandle(rowHandle) ? true : false;
         public void MakeColumnVisible(GridColumn c) { }
         public override void BestFitColumns() { Dgv?.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells); }
         public void ExpandAllGroups() { }
@@ -462,7 +462,15 @@ namespace DevExpress.XtraGrid.Views.Grid
         protected virtual void RaiseCustomRowCellEdit(CustomRowCellEditEventArgs e) => CustomRowCellEdit?.Invoke(this, e);
         public XtraEditors.Repository.RepositoryItem GetRowCellRepositoryItem(int rowHandle, GridColumn c) { var e = new CustomRowCellEditEventArgs(rowHandle, c, c?.ColumnEdit); CustomRowCellEdit?.Invoke(this, e); return e.RepositoryItem; }
         protected override GridColumn CreateColumn() => new GridColumn();
-        public Customization.CustomizationForm CustomizationForm => null;
+        Customization.CustomizationForm customizationForm;
+        public Customization.CustomizationForm CustomizationForm => customizationForm != null && !customizationForm.IsDisposed ? customizationForm : null;
+        /// <summary>Shows the column chooser made by CreateCustomizationForm.</summary>
+        public override void ShowCustomization()
+        {
+            if (CustomizationForm == null) { customizationForm = CreateCustomizationForm(); customizationForm.FormClosed += (s, e) => HideCustomizationForm?.Invoke(this, EventArgs.Empty); }
+            customizationForm.Show(); ShowCustomizationForm?.Invoke(this, EventArgs.Empty);
+        }
+        public override void HideCustomization() { CustomizationForm?.Close(); customizationForm = null; }
         public void ShowCustomization2() { }
         public override void Assign(BaseView v, bool copyEvents) { if (v is GridView g) { foreach (var c in g.Columns) { var n = CreateColumnInternal(); n.Assign(c); Columns.Add(n); } } }
         public GridView CreateCopy2() => new GridView();
@@ -489,13 +497,36 @@ namespace DevExpress.XtraGrid.Views.Grid
     public partial class GridColumnInfoArgs : Utils.Drawing.HeaderObjectInfoArgs { public GridColumn Column { get; set; } }
     public partial class GridRowInfoCollection : List<GridRowInfo> { }
 }
-namespace DevExpress.XtraGrid.Views.Grid.Customization { public partial class CustomizationForm : Form { public CustomizationForm(Grid.GridView v) { View = v; } public Grid.GridView View { get; } protected virtual void CreateListBox() { } protected virtual XtraEditors.Customization.CustomizationListBoxBase CreateCustomizationListBox() => new XtraEditors.Customization.CustomizationListBoxBase(); } }
-namespace DevExpress.XtraGrid.Views.Grid.Handler { public partial class GridHandler : Base.Handler.BaseViewHandler { public GridHandler(Grid.GridView v) : base(v) { } protected virtual bool OnKeyDown(KeyEventArgs e) => false; } }
+namespace DevExpress.XtraGrid.Views.Grid.Customization
+{
+    /// <summary>The column chooser: a window with the list of the view's hidden columns (ColumnsPage holds it).</summary>
+    public partial class CustomizationForm : Form
+    {
+        public CustomizationForm(Grid.GridView v)
+        {
+            View = v; Text = "Customization"; FormBorderStyle = FormBorderStyle.SizableToolWindow; ShowInTaskbar = false; ClientSize = new Size(220, 300);
+            ColumnsPage = new Panel { Dock = DockStyle.Fill }; Controls.Add(ColumnsPage);
+            CreateListBox();
+        }
+        public Grid.GridView View { get; }
+        public Control ColumnsPage { get; }
+        public XtraEditors.Customization.CustomizationListBoxBase ActiveListBox { get; private set; }
+        public XtraEditors.Customization.CustomizationListBoxBase Columns => ActiveListBox;
+        protected void SetActiveListBox(XtraEditors.Customization.CustomizationListBoxBase lb) => ActiveListBox = lb;
+        protected virtual void CreateListBox()
+        {
+            var lb = CreateCustomizationListBox() ?? new XtraEditors.Customization.CustomizationListBoxBase(this);
+            lb.Dock = DockStyle.Fill; ActiveListBox = lb; ColumnsPage.Controls.Add(lb); lb.Populate();
+        }
+        protected virtual XtraEditors.Customization.CustomizationListBoxBase CreateCustomizationListBox() => new XtraEditors.Customization.CustomizationListBoxBase(this);
+    }
+}
+namespace DevExpress.XtraGrid.Views.Grid.Handler { public partial class GridHandler : Base.Handler.BaseViewHandler { public GridHandler(Grid.GridView v) : base(v) { } public new Grid.GridView View => (Grid.GridView)base.View; protected override void OnKeyDown(KeyEventArgs e) { } } }
 namespace DevExpress.XtraGrid.Views.Grid.Drawing { public partial class GridViewDrawArgs { public Grid.ViewInfo.GridViewInfo ViewInfo { get; set; } public GraphicsCache Cache { get; set; } } }
 namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
 {
     public partial class GridViewInfo : GridViewInfoOld_ { public GridViewInfo(Grid.GridView v) : base(v) { } }
-    public enum GridHitTest { None, Column, ColumnEdge, ColumnFilterButton, ColumnPanel, ColumnButton, Row, RowCell, RowIndicator, RowPreview, RowDetail, RowEdge, Footer, GroupPanel, GroupPanelColumn, EmptyRow, FilterPanel, IndicatorHeaderPanel, VScrollBar, HScrollBar, Band, BandPanel, RowGroupButton, CustomizationForm, FixedLeftDiv, FixedRightDiv, MasterTabPageHeader, RowFooter, ViewCaption, CellButton }
+    public enum GridHitTest { None, Column, ColumnEdge, ColumnFilterButton, ColumnPanel, ColumnButton, Row, RowCell, RowIndicator, RowPreview, RowDetail, RowEdge, Footer, GroupPanel, GroupPanelColumn, EmptyRow, FilterPanel, IndicatorHeaderPanel, VScrollBar, HScrollBar, Band, BandPanel, RowGroupButton, CustomizationForm, FixedLeftDiv, FixedRightDiv, MasterTabPageHeader, RowFooter, ViewCaption, CellButton, FilterPanelText, FilterPanelCloseButton }
     public partial class GridHitInfo
     {
         public Grid.GridView View { get; set; }
