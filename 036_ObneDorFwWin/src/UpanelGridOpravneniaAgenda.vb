@@ -75,7 +75,7 @@ Public Class UpanelGridOpravneniaAgenda
     ''' once and never revoked later.
     ''' </summary>
     Private Sub ZakazaPovolEditaciu()
-        If oAplikaciaData.AktualnyUzivatel.Pristup("NastavitOpravnenia") = Data.ePristup.Dovoleny Then
+        If oAplikaciaData.AktualnyUzivatel.Pristup("NastavitOpravnenia") = Fw.Data.ePristup.Dovoleny Then
             NemozeEditovatOpravnenia = False
         Else
         End If
@@ -201,7 +201,7 @@ Public Class UpanelGridOpravneniaAgenda
     Private Sub HromadnaZmenaOpravneniAgendy(lAplikaciaWin As AplikaciaWin, preKoho As Data.tUzivatelBase, lPanelGrid As UpanelGridOpravneniaAgenda)
         ' Checks NastavitOpravneniaZaznamu, not the NastavitOpravnenia right that governs grid
         ' editing; only Zakázaný blocks.
-        If oAplikaciaData.AktualnyUzivatel.Pristup("NastavitOpravneniaZaznamu") = Data.ePristup.Zakázaný Then
+        If oAplikaciaData.AktualnyUzivatel.Pristup("NastavitOpravneniaZaznamu") = Fw.Data.ePristup.Zakázaný Then
             Info.Zakaz({"Nemáte oprávnenie na zmenu oprávnení agendy"})
         Else
             If preKoho Is Nothing Then

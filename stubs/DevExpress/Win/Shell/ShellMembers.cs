@@ -240,3 +240,14 @@ namespace DevExpress.Skins
         public int ImageCount { get; set; }
     }
 }
+namespace DevExpress.XtraEditors.Controls
+{
+    public partial class EditorButton
+    {
+        public EditorButton(EditorButtonImageOptions imageOptions, ButtonPredefines kind, Utils.SuperToolTip superTip) : this(kind)
+        {
+            if (imageOptions != null) Image = imageOptions.Image;
+            SuperTip = superTip;
+        }
+    }
+}
