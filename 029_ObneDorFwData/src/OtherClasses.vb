@@ -38,6 +38,5 @@ Public Enum eTypSlova
     Singular = Jednotné
     viacSlov = Množné
     PodlaTriedy = 2
-    ' The same without diacritics, as part 036 writes them.
-    Mnozne = 1
+    Mnozne = Množné
 End Enum

@@ -204,11 +204,6 @@ namespace DevExpress.XtraBars
 {
     public partial class BarItem { public XtraEditors.Controls.BorderStyles Border { get; set; } }
     public partial class Bar { public int Offset { get; set; } }
-    public partial class LinkPersistInfo
-    {
-        public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string caption, bool beginGroup, bool mostRecentlyUsed, bool visible, int width)
-            : this(userDefine, item, caption, beginGroup, mostRecentlyUsed, visible, width, null, BarItemPaintStyle.Standard) { }
-    }
 }
 namespace DevExpress.XtraBars.Navigation
 {

@@ -66,6 +66,7 @@ namespace DevExpress.Utils.Menu
     {
         internal ContextMenuStrip shown;
         public void HidePopup() { shown?.Close(); shown = null; }
+        public void Show(Control owner, Point location) { shown = ToContextMenuStrip(); shown.Show(owner, location); }
     }
 }
 namespace DevExpress.Utils
