@@ -17,6 +17,8 @@ Public Enum EnumDefDir
     Wcf = Predvoleny
     Server = GlobalnyAdresar
     Local = LokalnyAdresar
+    ' The name Info.VyberDirDef starts from before the user picks (the default).
+    Pl = Predvoleny
 End Enum
 
 ''' <summary>
