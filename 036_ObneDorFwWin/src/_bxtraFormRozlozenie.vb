@@ -1,4 +1,4 @@
-Partial Class _bxtraFormRozlozenie
+Partial Public Class _bxtraFormRozlozenie
 
     ''' <summary>Builds the form's bar (BarManagerEdit with BarHlavny: functions, save, close, view).</summary>
     Public Sub New()
