@@ -39,25 +39,6 @@ Partial Public Class Cesty
 End Class
 
 Partial Public Module Subory
-    Public Enum eTypReadOnly
-        Neexistuje = -1
-        Zapisovatelny = 0
-        [ReadOnly] = 1
-    End Enum
-
-    ''' <summary>Whether the file is read-only (for instance locked by source control), writable, or missing.</summary>
-    Public Function JeSuborReadOnly(ByVal pSubor As String) As eTypReadOnly
-        If Not File.Exists(pSubor) Then Return eTypReadOnly.Neexistuje
-        Return If((File.GetAttributes(pSubor) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly, eTypReadOnly.ReadOnly, eTypReadOnly.Zapisovatelny)
-    End Function
-
-    ''' <summary>The file name with every character a name cannot hold replaced by pNahrada.</summary>
-    Public Function VratKorektnyNazovSuboru(ByVal pNazov As String, ByVal pNahrada As Char) As String
-        If pNazov Is Nothing Then Return ""
-        Dim zle = Path.GetInvalidFileNameChars()
-        Return New String(pNazov.Select(Function(c) If(zle.Contains(c), pNahrada, c)).ToArray())
-    End Function
-
     ''' <summary>The program file's version.</summary>
     Public Function ProgramVerzia(ByVal cesta As String) As String
         Return FileVersionInfo.GetVersionInfo(cesta).FileVersion
@@ -66,14 +47,6 @@ Partial Public Module Subory
     ''' <summary>The program file's build date (its last write).</summary>
     Public Function ProgramVerziaDatum(ByVal cesta As String) As String
         Return File.GetLastWriteTime(cesta).ToString("dd.MM.yyyy")
-    End Function
-End Module
-
-Partial Public Module Retazce
-    ''' <summary>Whether the text can be a file (or, with pAdresar, a folder) name: not empty and no character a name cannot hold.</summary>
-    Public Function JeKorektnyNazovSuboru(ByVal pNazov As String, Optional ByVal pAdresar As Boolean = False) As Boolean
-        If String.IsNullOrWhiteSpace(pNazov) Then Return False
-        Return pNazov.IndexOfAny(Path.GetInvalidFileNameChars()) < 0
     End Function
 End Module
 
@@ -91,14 +64,6 @@ Partial Public Class Graficke
         Return bmp
     End Function
 
-    ''' <summary>The picture of a file, read into memory so the file stays free.</summary>
-    Public Shared Function ImageFromFile(ByVal pSubor As String) As Image
-        Using ms As New MemoryStream(File.ReadAllBytes(pSubor))
-            Using img = Image.FromStream(ms)
-                Return New Bitmap(img)
-            End Using
-        End Using
-    End Function
 End Class
 
 Partial Public Class AplikaciaBase
