@@ -7,4 +7,7 @@ Public Enum EnumWebVisible
     Zobrazeny = 2
     ZobrazenyOdkaz = 3
     Skryty = 4
+    ' Names other files of the program use for these members.
+    NenajdeStlpec = 5
+    ĎalšieStĺpce = 6
 End Enum

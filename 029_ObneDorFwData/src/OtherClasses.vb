@@ -8,6 +8,9 @@ Public Enum InGrid
     ' Names other files of the program use for these members.
     Yes = Visible
     Nikdy = Never
+    ' Names other files of the program use for these members.
+    YesIfPersistent = 1
+    YesIfBased = 2
 End Enum
 
 Public Enum eFormatField

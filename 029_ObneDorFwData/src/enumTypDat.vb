@@ -5,4 +5,6 @@ Public Enum enumTypDat
     NoGroup = 0
     IsGroup = 1
     IsInGroup = 2
+    ' Names other files of the program use for these members.
+    Ciselnik = 3
 End Enum

@@ -299,3 +299,11 @@ namespace DevExpress.XtraGrid.Menu
         protected bool RaiseClickEvent(object sender, object item) => false;
     }
 }
+namespace DevExpress.XtraGrid.Columns
+{
+    public partial class GridColumnSortInfoCollection
+    {
+        /// <summary>No column sorts the view any more.</summary>
+        public void ClearSorting() { foreach (var i in ToArray()) if (i.Column != null) i.Column.SortOrder = Data.ColumnSortOrder.None; Clear(); }
+    }
+}
