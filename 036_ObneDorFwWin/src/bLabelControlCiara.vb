@@ -29,7 +29,7 @@ Partial Public Class bLabelControlCiara
 
         Me.FontAutoSize = False
         Me.AutoSizeMode = LabelAutoSizeMode.Horizontal
-        Me.Appearance.ImageAlign = Drawing.ContentAlignment.MiddleLeft
+        Me.Appearance.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.ImageAlignToText = ImageAlignToText.LeftCenter
     End Sub
 
@@ -46,8 +46,8 @@ Partial Public Class bLabelControlCiara
     ' ========================================================================
     Private Sub SetFlatStyle()
         If _flatStyle Then
-            Me.LineColor = Drawing.Color.Silver
-            Me.ForeColor = Drawing.Color.DimGray
+            Me.LineColor = System.Drawing.Color.Silver
+            Me.ForeColor = System.Drawing.Color.DimGray
             Me.Appearance.Options.UseForeColor = True
         Else
             ' Nothing here is Color.Empty, which clears the explicit colours so the appearance

@@ -18,7 +18,7 @@ Public Class bLinkLabel
     Protected Overrides Sub OnCreateControl()
         MyBase.OnCreateControl()
 
-        Me.BackColor = Drawing.Color.Transparent
+        Me.BackColor = System.Drawing.Color.Transparent
 
         Me.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Padding = New System.Windows.Forms.Padding(0, 0, 0, 2)

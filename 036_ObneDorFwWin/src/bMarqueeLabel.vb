@@ -57,7 +57,7 @@ Public Class bMarqueeLabel
 
         Dim displayAsText As Boolean = False
 
-        Font = New Drawing.Font("Segoe UI Symbol", Font.Size)
+        Font = New System.Drawing.Font("Segoe UI Symbol", Font.Size)
 
         StartAnimaciuPosunu()
     End Sub

@@ -128,7 +128,7 @@ Partial Public Class uPanelGrid
     Public Overridable Sub GridDvojklik()
         If NieBaseGridDvojklik Then Exit Sub
         If Rezim = ePanelRezim.VyberMulti Then Exit Sub
-        Dim klikBod As System.Drawing.Point = Me.GridControl.PointToClient(Control.MousePosition)
+        Dim klikBod As System.Drawing.Point = Me.GridControl.PointToClient(System.Windows.Forms.Control.MousePosition)
         Dim hitInfo As DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitInfo = Me.GridView.CalcHitInfo(klikBod)
         If hitInfo.InRow Then
             ' The cast runs even in Vyber mode, because Or does not short-circuit, so the parent

@@ -307,3 +307,28 @@ namespace DevExpress.XtraGrid.Columns
         public void ClearSorting() { foreach (var i in ToArray()) if (i.Column != null) i.Column.SortOrder = Data.ColumnSortOrder.None; Clear(); }
     }
 }
+namespace DevExpress.Utils
+{
+    public partial class AppearanceObject
+    {
+        public ContentAlignment ImageAlign { get; set; }
+        /// <summary>Fills the bounds with the appearance's back colour.</summary>
+        public void FillRectangle(object cache, Rectangle bounds) => DrawBackground(cache, bounds);
+    }
+}
+namespace DevExpress.XtraEditors
+{
+    public partial class LabelControl
+    {
+        /// <summary>Colour of the line drawn beside the text (Color.Empty: none).</summary>
+        public Color LineColor { get; set; }
+    }
+}
+namespace DevExpress.XtraEditors
+{
+    public static partial class WindowsFormsSettings
+    {
+        /// <summary>Which version's default look the controls keep (a setting kept as given).</summary>
+        public static SettingsCompatibilityMode DefaultSettingsCompatibilityMode { get; set; }
+    }
+}
