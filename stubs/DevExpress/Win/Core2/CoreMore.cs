@@ -332,3 +332,41 @@ namespace DevExpress.XtraEditors
         public static SettingsCompatibilityMode DefaultSettingsCompatibilityMode { get; set; }
     }
 }
+namespace DevExpress.Utils
+{
+    public partial class ContextItemImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } }
+    /// <summary>A button shown over a control (here: an entry of the control's right-click menu, named by Name).</summary>
+    public partial class ContextItem
+    {
+        public string Name { get; set; } = "";
+        public Guid Id { get; set; }
+        public ContextItemAlignment Alignment { get; set; }
+        public ContextItemVisibility Visibility { get; set; }
+        public DefaultBoolean AllowGlyphSkinning { get; set; }
+        public AppearanceObject AppearanceHover { get; } = new AppearanceObject();
+        public AppearanceObject AppearanceNormal { get; } = new AppearanceObject();
+        public ContextItemImageOptions ImageOptions { get; } = new ContextItemImageOptions();
+        public string ToolTip { get; set; }
+    }
+    public partial class ContextButton : ContextItem { public string Caption { get; set; } }
+}
+namespace DevExpress.XtraEditors
+{
+    public partial class PictureEdit
+    {
+        /// <summary>The context buttons of the editor as a right-click menu; choosing one raises ContextButtonClick.</summary>
+        protected override void OnMouseUp(MouseEventArgs e)
+        {
+            base.OnMouseUp(e);
+            if (e.Button != MouseButtons.Right || Properties.ContextButtons.Count == 0) return;
+            var menu = new ContextMenuStrip();
+            foreach (var o in Properties.ContextButtons)
+            {
+                var ci = o as Utils.ContextItem; if (ci == null || ci.Visibility == Utils.ContextItemVisibility.Hidden) continue;
+                var text = (ci as Utils.ContextButton)?.Caption; if (string.IsNullOrEmpty(text)) text = ci.ToolTip ?? ci.Name;
+                menu.Items.Add(text, ci.ImageOptions.Image, (s, a) => ContextButtonClick?.Invoke(this, new Utils.ContextItemClickEventArgs { Item = ci }));
+            }
+            menu.Show(this, e.Location);
+        }
+    }
+}
