@@ -75,3 +75,35 @@ Partial Public Class AplikaciaBase
         End Get
     End Property
 End Class
+
+Partial Public Class Nastavenia
+    ''' <summary>Stores remembered values (name, value) in the file Subor.</summary>
+    Public Sub Uloz(ByVal pHodnoty As Dictionary(Of String, String))
+        Dim koren As New Xml.Linq.XElement("Hodnoty")
+        If pHodnoty IsNot Nothing Then
+            For Each kv In pHodnoty
+                koren.Add(New Xml.Linq.XElement("Hodnota", New Xml.Linq.XAttribute("Nazov", kv.Key), If(kv.Value, "")))
+            Next
+        End If
+        Directory.CreateDirectory(Path.GetDirectoryName(Path.GetFullPath(Subor)))
+        koren.Save(Subor)
+    End Sub
+
+    ''' <summary>Reads the remembered values back from Subor; False (and the list left as it was) when there is none or it cannot be read.</summary>
+    Public Function Nacitaj(ByRef pHodnoty As Dictionary(Of String, String)) As Boolean
+        ChybaNacitaniaXML = False
+        If String.IsNullOrEmpty(Subor) OrElse Not File.Exists(Subor) Then Return False
+        Try
+            Dim koren = Xml.Linq.XElement.Load(Subor)
+            Dim hodnoty As New Dictionary(Of String, String)
+            For Each e In koren.Elements("Hodnota")
+                hodnoty(CStr(e.Attribute("Nazov"))) = e.Value
+            Next
+            pHodnoty = hodnoty
+            Return True
+        Catch ex As Xml.XmlException
+            ChybaNacitaniaXML = True
+            Return False
+        End Try
+    End Function
+End Class

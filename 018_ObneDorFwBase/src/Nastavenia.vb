@@ -10,7 +10,7 @@ Imports System.Xml.Serialization
 ''' súboru Subor (Uloz) a načítajú z neho späť (Nacitaj). Jednoduché hodnoty sa zapisujú ako
 ''' text, ostatné cez XmlSerializer ich typu. Nečitateľný súbor nastaví ChybaNacitaniaXML.
 ''' </summary>
-Public Class Nastavenia
+Partial Public Class Nastavenia
 
     ''' <summary> Súbor, do ktorého sa nastavenia ukladajú. </summary>
     <XmlIgnore>
