@@ -370,3 +370,45 @@ namespace DevExpress.XtraEditors
         }
     }
 }
+namespace DevExpress.Data
+{
+    /// <summary>The columns a data controller offers (name and type of each field of its list).</summary>
+    public partial class DataColumnInfoCollection : List<DataColumnInfo> { }
+    public partial class DataColumnInfo { public DataColumnInfo(string name, Type type) { Name = name; Type = type; } public string Name { get; } public Type Type { get; } }
+    /// <summary>Fills a controller's columns from its list's properties.</summary>
+    public partial class DataControllerHelper
+    {
+        readonly BaseGridController owner;
+        public DataControllerHelper(BaseGridController owner) { this.owner = owner; }
+        public void PopulateColumns()
+        {
+            owner.Columns.Clear();
+            var t = owner.ListSource == null ? null : System.Windows.Forms.ListBindingHelper.GetListItemType(owner.ListSource);
+            if (t == null) return;
+            foreach (System.ComponentModel.PropertyDescriptor p in System.ComponentModel.TypeDescriptor.GetProperties(t)) owner.Columns.Add(new DataColumnInfo(p.Name, p.PropertyType));
+        }
+    }
+    public partial class BaseGridController
+    {
+        DataControllerHelper helper;
+        public object ListSource { get; set; }
+        public DataColumnInfoCollection Columns { get; } = new DataColumnInfoCollection();
+        public DataColumnInfoCollection DetailColumns { get; } = new DataColumnInfoCollection();
+        public DataControllerHelper Helper => helper ?? (helper = new DataControllerHelper(this));
+        public event EventHandler Refreshed;
+        /// <summary>The controller read its list again.</summary>
+        public void DoRefresh() => Refreshed?.Invoke(this, EventArgs.Empty);
+    }
+}
+namespace DevExpress.Data.Details
+{
+    public partial class DetailInfo { public System.Collections.IList DetailList { get; set; } }
+}
+namespace DevExpress.XtraGrid.Views.Base
+{
+    public partial class ColumnView
+    {
+        /// <summary>A detail view builds its data controller for the detail list it shows.</summary>
+        public virtual void CheckRecreateDataController(object detailList) => CheckRecreateDataController();
+    }
+}
