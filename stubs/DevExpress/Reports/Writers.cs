@@ -264,6 +264,13 @@ namespace DevExpress.XtraPrinting.Export
                 foreach (var t in p.AllBricks().OfType<TextBrick>().Where(t => !string.IsNullOrEmpty(t.Text)))
                     sb.Append($"<div style=\"position:absolute;left:{t.Rect.X:0}px;top:{t.Rect.Y:0}px;width:{t.Rect.Width:0}px;height:{t.Rect.Height:0}px;font-family:Arial;font-size:{(t.Font?.SizeInPoints ?? 9):0.#}pt{(t.Font != null && t.Font.Bold ? ";font-weight:bold" : "")}\">")
                       .Append(System.Net.WebUtility.HtmlEncode(t.Text).Replace("\n", "<br>")).Append("</div>\n");
+                foreach (var im in p.AllBricks().OfType<ImageBrick>().Where(i => i.Image != null))
+                    using (var ms = new MemoryStream())
+                    {
+                        using (var bmp = new Bitmap(im.Image)) bmp.Save(ms, ImageFormat.Png);
+                        var r = PageRenderer.Fit(im.Image, im.Rect, im.SizeMode);
+                        sb.Append($"<img style=\"position:absolute;left:{r.X:0}px;top:{r.Y:0}px;width:{r.Width:0}px;height:{r.Height:0}px\" src=\"data:image/png;base64,{Convert.ToBase64String(ms.ToArray())}\">\n");
+                    }
                 sb.Append("</div>\n");
             }
             return sb.Append("</body></html>\n").ToString();
