@@ -317,7 +317,11 @@ namespace DevExpress.XtraRichEdit
     public static partial class MailMerge
     {
         public static string FieldMark(string name) => "\u00ab" + name + "\u00bb";
-        static readonly Regex rtfField = new Regex(@"(?:\\'ab|\u00ab|\\u171 ?\??)\s*([^\\{}\u00bb]+?)\s*(?:\\'bb|\u00bb|\\u187 ?\??)", RegexOptions.IgnoreCase);
+        static readonly Regex rtfField = new Regex(@"(?:\\'ab|\u00ab|\\u171 ?\??)\s*((?:[^\\{}\u00bb]|\\'[0-9a-f]{2}|\\u-?\d+ ?\??)+?)\s*(?:\\'bb|\u00bb|\\u187 ?\??)", RegexOptions.IgnoreCase);
+        /// <summary>A field name as RTF escapes it (\'hh, \uN?) back to its characters.</summary>
+        static string Unescape(string name) => Regex.Replace(name, @"\\'([0-9a-fA-F]{2})|\\u(-?\d+) ?\??", m => m.Groups[1].Success
+            ? Encoding.GetEncoding(1252).GetString(new[] { Convert.ToByte(m.Groups[1].Value, 16) })
+            : ((char)(ushort)short.Parse(m.Groups[2].Value)).ToString());
         static readonly Regex fldInst = new Regex(@"\{\\field\s*\{\\\*\\fldinst\s*\{?[^{}]*?MERGEFIELD\s+""?([^""\\{}\s]+)""?[^{}]*\}?\}\s*\{\\fldrslt\s*(\{[^{}]*\}|[^{}])*\}\s*\}");
 
         /// <summary>Replaces each merge field by the value the function gives (a field with no value stays).</summary>
@@ -327,7 +331,7 @@ namespace DevExpress.XtraRichEdit
             if (isRtf)
             {
                 doc = fldInst.Replace(doc, m => { var v = value(m.Groups[1].Value); return v == null ? m.Value : EscapeRtf(v); });
-                return rtfField.Replace(doc, m => { var v = value(m.Groups[1].Value.Trim()); return v == null ? m.Value : EscapeRtf(v); });
+                return rtfField.Replace(doc, m => { var v = value(Unescape(m.Groups[1].Value).Trim()); return v == null ? m.Value : EscapeRtf(v); });
             }
             return Regex.Replace(doc, "\u00ab([^\u00bb]+)\u00bb", m => value(m.Groups[1].Value.Trim()) ?? m.Value);
         }
