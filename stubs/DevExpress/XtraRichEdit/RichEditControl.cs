@@ -192,6 +192,7 @@ namespace DevExpress.XtraRichEdit
             }
         }
 
+        static string ExtensionOf(DocumentFormat f) => f == DocumentFormat.PlainText ? ".txt" : f == DocumentFormat.Html ? ".html" : ".rtf";
         public void LoadDocument(string fileName) => LoadDocument(fileName, FormatOf(fileName));
         public void LoadDocument(string fileName, DocumentFormat format)
         {
@@ -227,7 +228,8 @@ namespace DevExpress.XtraRichEdit
         {
             var o = Options.DocumentSaveOptions;
             if (!string.IsNullOrEmpty(o.CurrentFileName)) SaveDocument(o.CurrentFileName, o.CurrentFormat == DocumentFormat.Undefined ? FormatOf(o.CurrentFileName) : o.CurrentFormat);
-            else if (!string.IsNullOrEmpty(o.DefaultFileName) && Path.IsPathRooted(o.DefaultFileName)) SaveDocument(o.DefaultFileName, o.DefaultFormat);
+            else if (!string.IsNullOrEmpty(o.DefaultFileName) && Path.IsPathRooted(o.DefaultFileName))
+                SaveDocument(Path.HasExtension(o.DefaultFileName) ? o.DefaultFileName : o.DefaultFileName + ExtensionOf(o.DefaultFormat), o.DefaultFormat);
             else SaveDocumentAs();
         }
         public void SaveDocument(string fileName) => SaveDocument(fileName, FormatOf(fileName));
