@@ -34,6 +34,8 @@ Public Class Cesty
         DC
         DefSaund
         Wcf
+        Pivot
+        ZoznamNastaveniBIPivot
     End Enum
 
     Private Shared _exe As String

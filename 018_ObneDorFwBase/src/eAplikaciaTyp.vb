@@ -74,4 +74,5 @@ Public Enum eAplikaciaTyp
     PersonalVyhodnotenieUzemneVyhodnotenie = 2014
     PersonalKompetencnyModel = 2015
     Nakup = 2016
+    GC = 2017
 End Enum

@@ -8,6 +8,7 @@ Public Enum InGrid
     ' Names other files of the program use for these members.
     Yes = Visible
     Nikdy = Never
+    Show = Visible
 End Enum
 
 Public Enum eFormatField
@@ -39,4 +40,5 @@ Public Enum eTypSlova
     viacSlov = Množné
     PodlaTriedy = 2
     Mnozne = Množné
+    Zakladny = Jednotné
 End Enum

@@ -556,3 +556,70 @@ Public Class GoogleKalendarFw
     Public Overridable Sub SpustiOknoSynchronizacie()
     End Sub
 End Class
+
+''' <summary>
+''' Synchronizes the calendar's appointments with the Outlook calendar: each appointment Outlook
+''' lacks is written there, and each Outlook item the calendar lacks is added to it. Two entries are
+''' the same when subject and start agree.
+''' </summary>
+Public Class frmSynchronizaciaOutlook
+    Inherits System.Windows.Forms.Form
+
+    Private ReadOnly oStorage As DevExpress.XtraScheduler.SchedulerStorage
+    Private ReadOnly oAplikaciaWin As AplikaciaWin
+    Private ReadOnly lblStav As New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter}
+    Private WithEvents cmdSynchronizovat As New Button With {.Text = "Synchronizovať", .Dock = DockStyle.Bottom, .Height = 30}
+
+    Public Sub New(lStorage As DevExpress.XtraScheduler.SchedulerStorage, lAplikaciaWin As AplikaciaWin)
+        oStorage = lStorage
+        oAplikaciaWin = lAplikaciaWin
+        Text = "Synchronizácia s Outlook"
+        StartPosition = FormStartPosition.CenterParent
+        Size = New Size(360, 160)
+        Controls.Add(lblStav)
+        Controls.Add(cmdSynchronizovat)
+    End Sub
+
+    ''' <summary>
+    ''' Returns False when Outlook cannot be reached; the counts say how many entries went each way.
+    ''' </summary>
+    Public Function Synchronizuj(ByRef Exportovane As Integer, ByRef Importovane As Integer) As Boolean
+        Dim Kalendar As Microsoft.Office.Interop.Outlook.MAPIFolder
+        Try
+            Kalendar = New Microsoft.Office.Interop.Outlook.Application().GetNamespace("MAPI").GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderCalendar)
+        Catch
+            Return False
+        End Try
+        Dim VOutlooku As List(Of Microsoft.Office.Interop.Outlook.AppointmentItem) = Kalendar.Items.OfType(Of Microsoft.Office.Interop.Outlook.AppointmentItem)().ToList()
+        Dim VKalendari As List(Of DevExpress.XtraScheduler.Appointment) = oStorage.Appointments.ToList()
+        For Each A In VKalendari
+            If Not VOutlooku.Any(Function(o) o.Subject = A.Subject AndAlso o.Start = A.Start) Then
+                Dim N = CType(Kalendar.Items.Add(Microsoft.Office.Interop.Outlook.OlItemType.olAppointmentItem), Microsoft.Office.Interop.Outlook.AppointmentItem)
+                N.Subject = A.Subject
+                N.Start = A.Start
+                N.End = A.End
+                N.Body = A.Description
+                N.Location = A.Location
+                N.AllDayEvent = A.AllDay
+                N.Save()
+                Exportovane += 1
+            End If
+        Next
+        For Each O In VOutlooku
+            If Not VKalendari.Any(Function(a) a.Subject = O.Subject AndAlso a.Start = O.Start) Then
+                oStorage.Appointments.Add(New DevExpress.XtraScheduler.Appointment(O.Start, O.End, O.Subject) With {.Description = O.Body, .Location = O.Location, .AllDay = O.AllDayEvent})
+                Importovane += 1
+            End If
+        Next
+        Return True
+    End Function
+
+    Private Sub cmdSynchronizovat_Click(sender As Object, e As EventArgs) Handles cmdSynchronizovat.Click
+        Dim Exportovane, Importovane As Integer
+        If Synchronizuj(Exportovane, Importovane) Then
+            lblStav.Text = String.Format("Do Outlooku: {0}, z Outlooku: {1}", Exportovane, Importovane)
+        Else
+            lblStav.Text = "Outlook nie je dostupný."
+        End If
+    End Sub
+End Class

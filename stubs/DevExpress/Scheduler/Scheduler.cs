@@ -116,7 +116,19 @@ namespace DevExpress.XtraScheduler
         IEnumerator IEnumerable.GetEnumerator() => items.GetEnumerator();
         internal Action<IList> Inserted, Deleted;
         internal Func<T, bool> Deleting;
-        public void Add(T item) { items.Add(item); Inserted?.Invoke(new List<T> { item }); }
+        /// <summary>Adds the object; with a bound list that can make records, a new record gets its mapped values.</summary>
+        public void Add(T item)
+        {
+            if (dataSource is IBindingList bl && bl.AllowNew) { var rec = bl.AddNew(); ToRecord(item, rec); (rec as IEditableObject)?.EndEdit(); }
+            items.Add(item); Inserted?.Invoke(new List<T> { item });
+        }
+        protected virtual void ToRecord(T item, object record) { }
+        protected static void Set(object rec, string member, object value)
+        {
+            if (rec == null || string.IsNullOrEmpty(member)) return;
+            var p = TypeDescriptor.GetProperties(rec).Find(member, true);
+            if (p != null && !p.IsReadOnly) p.SetValue(rec, value ?? (p.PropertyType.IsValueType ? Activator.CreateInstance(p.PropertyType) : null));
+        }
         public void AddRange(IEnumerable<T> range) { var l = range.ToList(); items.AddRange(l); Inserted?.Invoke(l); }
         public bool Remove(T item)
         {
@@ -150,6 +162,13 @@ namespace DevExpress.XtraScheduler
         public Appointment CreateAppointment(AppointmentType type) => new Appointment(type);
         public List<Appointment> GetAppointments(TimeInterval interval) => items.Where(a => new TimeInterval(a.Start, a.End).IntersectsWith(interval)).ToList();
         protected override object Source(Appointment a) => a.Source;
+        protected override void ToRecord(Appointment a, object r)
+        {
+            a.Source = r;
+            Set(r, Mappings.Start, a.Start); Set(r, Mappings.End, a.End); Set(r, Mappings.Subject, a.Subject); Set(r, Mappings.Description, a.Description);
+            Set(r, Mappings.Location, a.Location); Set(r, Mappings.AllDay, a.AllDay);
+            if (a.ResourceId != null) Set(r, Mappings.ResourceId, a.ResourceId);
+        }
         protected override Appointment FromRecord(object r) => new Appointment
         {
             Source = r,
