@@ -246,6 +246,15 @@ Public Class XPCollectionSun
     ''' False is the default and means security criteria are applied. True leaves them out.
     ''' </summary>
     Property iSecurityOn As Boolean = False Implements IXpoCollectionSun.iSecurityOn
+    ''' <summary>The name callers (mass change, report data) set iSecurityOn under: True switches security off.</summary>
+    Public Property NoSecurity As Boolean
+        Get
+            Return iSecurityOn
+        End Get
+        Set(value As Boolean)
+            iSecurityOn = value
+        End Set
+    End Property
 
     Dim _FixCriteria As DevExpress.Data.Filtering.CriteriaOperator
     Property iFixCriteria As DevExpress.Data.Filtering.CriteriaOperator Implements IXpoCollectionSun.iFixCriteria
