@@ -151,7 +151,7 @@ Partial Public Class SqlManager
 
     End Class
 
-    Public Class SqlPrenosPriebeh
+    Partial Public Class SqlPrenosPriebeh
         Public Property Percent As Integer
         Public Property Text As String
     End Class
