@@ -147,7 +147,7 @@ Partial Public Class SqlManager : Inherits bXtraForm
                Exit Sub
             End If
             If Not Info.Yn($"Použiť {doc.Session.PripravitZmeny(doc.DataEdit).Count:N0} zmien tabuľky {doc.DataEdit.Objekt}?" & vbCrLf & "Zmeny obchádzajú XPO validácie a audit.") Then Exit Sub
-            Dim timeout As TimeSpan = TimeoutSql()
+            Dim timeout As Integer = TimeoutSql()
             Dim prerusena As Boolean = False
             Await Pracovat(doc, Function()
                                    prerusena = Not doc.Session.Zmeny(doc.DataEdit, timeout)
@@ -188,7 +188,7 @@ Partial Public Class SqlManager : Inherits bXtraForm
             Dim cesta As String = ofd.FileName
             Dim zaznamy As DataTable = Nothing
             Await Pracovat(doc, Function()
-                                   zaznamy = NacitatCsv(cesta, oddelovac)
+                                   zaznamy = SqlSubory.NacitatCsv(cesta, oddelovac)
                                    Return Nothing
                                 End Function,
                            Sub(x As Object)

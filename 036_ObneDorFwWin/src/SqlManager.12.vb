@@ -307,15 +307,13 @@ Partial Public Class SqlManager
             If String.IsNullOrWhiteSpace(sql) Then Return
             ' Read on the UI thread before the worker starts.
             Dim timeout = Me.TimeoutSql(), limit = Me.LimitRiadkov() : doc.PoslednySql = sql
-            Await Me.Pracovat(doc, Function()
-                                       Dim nazov = "", sh = doc.Thread.nazov, prihlasenie = doc.Thread.prihlasenie
-                                       Return doc.Thread.OdoslatPrikazAsync(sql, Systemove.SqlPrikazy.Vratane, nazov, sh, prihlasenie, timeout, limit)
-                                   End Function, Sub(result As Object)
-                                                     ' Results other than TabulkaSql are not shown.
-                                                     If TypeOf result IsNot TabulkaSql Then Return
-                                                     DirectCast(result, TabulkaSql).PoziciaBloku = začiatokRiadku
-                                                     doc.PoslednySql = sql : doc.ZobrazitVysledok(result, ZobrazitVysledokSqlDotaz.Vsetko)
-                                                 End Sub)
+            Await Me.Pracovat(doc, Function() doc.Session.Vykonat(sql, timeout, limit, doc.Rusenie.Token),
+                              Sub(result As Object)
+                                  Dim v = DirectCast(result, SqlVysledok)
+                                  ' The error line counts from the start of the block that ran.
+                                  If v.Chyba IsNot Nothing Then v.ChybaRiadok += začiatokRiadku
+                                  doc.PoslednySql = sql : doc.ZobrazitVysledok(v)
+                              End Sub)
         Catch ex As Exception
             Info.Vystraha(ex.Message)
         End Try
