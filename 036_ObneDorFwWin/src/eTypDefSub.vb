@@ -11,4 +11,6 @@ Public Enum eTypDefSub
     Vlastny = Vlastne
     Prednastaveny = Defaultne
     Preddefinovany = Defaultne
+    Zakladny = Defaultne
+    Designer = Defaultne
 End Enum

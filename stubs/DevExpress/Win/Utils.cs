@@ -487,7 +487,7 @@ namespace DevExpress.Utils.Menu
             foreach (var i in Items) { if (i.BeginGroup && m.Items.Count > 0) m.Items.Add(new ToolStripSeparator()); m.Items.Add(i.ToToolStrip()); }
             return m;
         }
-        public void ShowPopup(Control control, Point pos) { if (control != null && Items.Count > 0) ToContextMenuStrip().Show(control, pos); }
+        public void ShowPopup(Control control, Point pos) { if (control != null && Items.Count > 0) (shown = ToContextMenuStrip()).Show(control, pos); }
     }
     public static partial class MenuManagerHelper
     {
