@@ -13,4 +13,9 @@ Public Enum eTypDefSub
     Preddefinovany = Defaultne
     Zakladny = Defaultne
     Designer = Defaultne
+    ' Names the layout managers use: the shipped (system) default, a shared one prepared for all.
+    Systemovy = Defaultne
+    DefaultnýPredpripravený = Defaultne
+    Spolocny_System = Spolocne
+    SpoločnýPredpripravený = Spolocne
 End Enum
