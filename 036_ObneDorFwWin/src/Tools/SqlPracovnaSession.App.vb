@@ -27,6 +27,15 @@ Partial Public Class SqlManager
             Return True
         End Function
 
+        ''' <summary>
+        ''' Backs the SQLite database up into the file (online, page by page); the text that is
+        ''' opened as a new document says where it went.
+        ''' </summary>
+        Public Function Backup(cesta As String, timeout As Integer) As String
+            SqliteZaloha(cesta, timeout)
+            Return "-- Záloha databázy " & AktualnaDatabaza & " uložená do " & cesta
+        End Function
+
         ''' <summary>Writes the edited table's changes; True when they were all written.</summary>
         Public Function Zmeny(data As SqlEditData, timeout As Integer) As Boolean
             UlozitZmeny(data, timeout, CancellationToken.None)
