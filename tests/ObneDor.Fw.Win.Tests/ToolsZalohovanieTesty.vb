@@ -21,12 +21,12 @@ Public Class ToolsZalohovanieTesty
             Assert.True(File.Exists(zaloha.VyslednyZalohovanyZipSubor), zaloha.dovodChyby)
             Assert.StartsWith(Path.GetFullPath(ciel), Path.GetFullPath(zaloha.VyslednyZalohovanyZipSubor))
             Dim rozbalene = Path.Combine(p.Adresar, "rozbalene")
-            Compression.ZipFile.ExtractToDirectory(zaloha.VyslednyZalohovanyZipSubor, rozbalene)
+            DevExpress.Compression.ZipArchive.Read(zaloha.VyslednyZalohovanyZipSubor).Extract(rozbalene)
             Dim db = Directory.GetFiles(rozbalene, "*.db", SearchOption.AllDirectories).Single()
             Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & db)
                 c.Open()
                 Using cmd = c.CreateCommand()
-                    cmd.CommandText = "SELECT COUNT(*) FROM Uzivatel"
+                    cmd.CommandText = "SELECT COUNT(*) FROM tUzivatelBase"
                     Assert.True(CLng(cmd.ExecuteScalar()) >= 1)
                 End Using
             End Using
