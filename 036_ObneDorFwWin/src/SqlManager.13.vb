@@ -20,7 +20,11 @@ Partial Public Class SqlManager
         If panel Is Nothing OrElse panel.Bezi Then Return
         If sender Is btnRollback AndAlso Not Info.Yn("Vrátiť späť celú otvorenú transakciu tejto záložky?") Then Return
         ' Any sender other than btnBegin or btnCommit is sent as ROLLBACK.
-        Await Pracovat(panel, Function() panel.Session.Transakcia(If(sender Is btnBegin, "BEGIN", If(sender Is btnCommit, "COMMIT", "ROLLBACK"))), Sub(priebeh) panel.PoskytnutPriebeh(priebeh))
+        Dim prikaz = If(sender Is btnBegin, "BEGIN", If(sender Is btnCommit, "COMMIT", "ROLLBACK"))
+        Await Pracovat(panel, Function()
+                                  If prikaz = "BEGIN" Then panel.Session.ZacatTransakciu() Else panel.Session.UkoncitTransakciu(prikaz = "COMMIT")
+                                  Return prikaz
+                              End Function, Sub(hotovo As Object) panel.Spravy.Text &= vbCrLf & CStr(hotovo))
     End Sub
 
     Private Async Sub ObnovitExplorer() Handles MenuObnovit.Click
