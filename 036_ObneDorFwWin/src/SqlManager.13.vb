@@ -32,7 +32,7 @@ Partial Public Class SqlManager
         ' the next one.
         If metadataBezia OrElse vytvorSession Is Nothing Then Exit Sub
         metadataBezia = True
-        Dim ses As SqlSession = Nothing
+        Dim ses As SqlPracovnaSession = Nothing
         ' The database is taken from the tab that is active now, before the await, so the explorer
         ' matches the click.
         Dim db As String = Aktualny()?.Session.AktualnaDatabaza
@@ -40,7 +40,7 @@ Partial Public Class SqlManager
         Try
             explorerDatabaza = db
             ses = SessionPreAktualnuDatabazu()
-            objekty = Await Task.Run(Function() nastrojeDb.NastrojeSql(ses).Objekty())
+            objekty = Await Task.Run(Function() nastrojeDb.NacitatObjekty(ses))
             NaplnitNavigaciu()
             For Each panel In VsetkyDokumenty()
                 panel.Editor.Navrhy = objekty.Select(Function(o) o.Nazov).ToList()
@@ -57,11 +57,11 @@ Partial Public Class SqlManager
     Private Async Sub ObnovitDatabazy(Optional sender As Object = Nothing, Optional e As EventArgs = Nothing) Handles MenuDatabazy.Click
         If databazyBezia OrElse vytvorSession Is Nothing OrElse Not ServeroveDatabazy() Then Exit Sub
         databazyBezia = True
-        Dim ses As SqlSession = Nothing
+        Dim ses As SqlPracovnaSession = Nothing
         Try
             ses = vytvorSession()
             Dim sql As String = nastrojeDb.DatabazySql()
-            Dim dt As DataTable = Await Task.Run(Function() ses.NacitajTabulku(sql))
+            Dim dt As DataTable = Await Task.Run(Function() ses.Nacitat(sql))
             ' The form may have closed while the query ran. In that case no control is touched.
             If IsDisposed Then Return
             GridDatabazy.DataSource = dt
@@ -104,7 +104,11 @@ Partial Public Class SqlManager
             Dim otvorit As Boolean = False
             ' otvorit is passed only to the progress callback and is read after the await. The
             ' list is reloaded and a tab opened only when it is True.
-            Await Pracovat(panel, Function() panel.Session.Vykonaj(sql, vysledok), Sub(priebeh) panel.PoskytnutPriebeh(priebeh, vysledok, otvorit))
+            Await Pracovat(panel, Function() panel.Session.Vykonat(sql, vysledok, 100, panel.Rusenie.Token),
+                           Sub(v As Object)
+                               panel.ZobrazitVysledok(DirectCast(v, SqlVysledok))
+                               otvorit = DirectCast(v, SqlVysledok).Chyba Is Nothing
+                           End Sub)
             If otvorit Then
                 ObnovitDatabazy(Nothing, Nothing)
                 NovyDokument("", nazov, nazov)
@@ -127,7 +131,7 @@ Partial Public Class SqlManager
             Dim importPanel = NovyDokument("-- Import SQL: " & Path.GetFileName(dialog.Cesta.Text), "Import " & Path.GetFileName(dialog.Cesta.Text), databaza)
             ' The import runs on its own session that opens at the tab's database. The tab's
             ' session and transaction are left alone.
-            Dim oddelenyVstup As SqlSession = vytvorSession()
+            Dim oddelenyVstup As SqlPracovnaSession = vytvorSession()
             oddelenyVstup.NastavitDatabazuPriOtvoreni(databaza)
             ' Dialog values are copied to locals before the await, so the work lambda never reads
             ' dialog controls.
@@ -140,8 +144,12 @@ Partial Public Class SqlManager
             Dim progress = PriebehPrenosu(importPanel)
             Try
                 Await Pracovat(importPanel,
-                               Function() oddelenyVstup.VykonajSubor(cesta, [stop], presmerovatDb, kodovanie, timeout),
-                               Sub(p) progress(p))
+                               Function() oddelenyVstup.ImportSql(cesta, timeout, [stop], presmerovatDb, kodovanie, importPanel.Rusenie.Token, progress),
+                               Sub(v As Object)
+                                   Dim r = DirectCast(v, SqlImportVysledok)
+                                   importPanel.Spravy.Text &= vbCrLf & $"Príkazov: {r.Prikazy:N0}, zmenených riadkov: {r.ZmeneneRiadky:N0}, chýb: {r.PocetChyb:N0}" &
+                                       If(r.Zrusene, " (zrušené)", "") & If(r.Chyby.Count > 0, vbCrLf & String.Join(vbCrLf, r.Chyby), "")
+                               End Sub)
             Finally
                 oddelenyVstup.Dispose()
                 ' This runs even after a failed import, because statements executed before the
