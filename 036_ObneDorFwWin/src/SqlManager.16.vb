@@ -51,8 +51,9 @@ Partial Class SqlManager
                     Dim targetPath As String = target.FileName
                     Dim timeout As Integer = TimeoutSql()
                     Await Pracovat(panel, Function()
-                                              Return SqlPracovnaSession.ObnovitSqliteZalohu(sourcePath, targetPath, timeout)
-                                          End Function, Sub(obj) OhlasitChybu(CType(obj, SqlKeyValue).Value))
+                                              SqlPracovnaSession.SqliteObnovitAkoNova(sourcePath, targetPath, timeout)
+                                              Return targetPath
+                                          End Function, Sub(obj) Info.Oznam("Databáza SQLite obnovená do " & CStr(obj)))
 
                 End If
             End Using
