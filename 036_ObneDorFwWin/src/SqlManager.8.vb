@@ -345,7 +345,12 @@ Partial Public Class SqlManager
             For Each row As DataRow In data.Tabulka.Rows
                 If row.RowState = DataRowState.Unchanged OrElse row.RowState = DataRowState.Detached Then Continue For
                 Dim zmena As New SqlZmena()
-                Dim format = Function(v As Object, t As Type) VzorHodnoty(v, t, Engine)
+                ' Each value becomes a parameter (@p0, @p1, ...) that UlozitZmeny binds with its type.
+                Dim format = Function(v As Object, t As Type) As String
+                                 zmena.Hodnoty.Add(If(Convert.IsDBNull(v), Nothing, v))
+                                 zmena.Typy.Add(t)
+                                 Return "@p" & (zmena.Hodnoty.Count - 1)
+                             End Function
                 Dim stlpce As New List(Of String)
                 Dim hodnoty As New List(Of String)
                 If row.RowState <> DataRowState.Deleted Then
