@@ -118,6 +118,8 @@ Public Class SpolocneAppData
     ''' </summary>
     ''' <remarks></remarks>
     Public Melvavel As Boolean
+    ''' <summary>The build for the maker's own service desk: its administrators do not see the System menu.</summary>
+    Public Bukna As Boolean
 
     ''' <summary>
     ''' True ak sa pripojujem na databázu DemoTest.
