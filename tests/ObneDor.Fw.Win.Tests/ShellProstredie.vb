@@ -13,6 +13,8 @@ Public NotInheritable Class ShellProstredie
     Public ReadOnly Monitor As New EswMonitorStandIn.MonitorServer()
     Public ReadOnly AppData As AplikaciaData
     Public ReadOnly AppWin As AplikaciaWin
+    ''' <summary>The texts of the message boxes the start showed.</summary>
+    Public ReadOnly Hlasky As New List(Of String)
 
     Public Sub New(Optional autoLogin As Boolean = True)
         Directory.CreateDirectory(Adresar)
@@ -51,8 +53,17 @@ Public NotInheritable Class ShellProstredie
                 okno.Close()
             End Sub
         sledovac.Start()
-        AppWin.Start(GetType(bMDIMain))
-        sledovac.Dispose()
+        ' Message boxes on the way (demo mode, the closing question) are answered as a user would: OK, Yes.
+        DevExpress.XtraEditors.XtraMessageBox.Answer = Function(text, caption, buttons)
+                                                           Hlasky.Add(text)
+                                                           Return If(buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
+                                                       End Function
+        Try
+            AppWin.Start(GetType(bMDIMain))
+        Finally
+            DevExpress.XtraEditors.XtraMessageBox.Answer = Nothing
+            sledovac.Dispose()
+        End Try
         If chyba IsNot Nothing Then Throw New Exception("Check on the main window failed", chyba)
         Assert.True(hotovo, "the main window was not shown")
     End Sub
