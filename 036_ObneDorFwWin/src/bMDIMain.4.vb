@@ -464,19 +464,19 @@ Partial Public Class bMDIMain : Inherits bXtraForm
                     Dim lxx0 = CType(lLayer.ConnectionSun, System.Data.SqlClient.SqlConnection)
                     polozkaMenu = String.Format("{0} (MSSQL {1})", lxx0.DataSource, lxx0.ServerVersion).ToString
                 Case eSQLEngineType.SQLServerCE
-                    Dim lxx0 = lLayer.ConnectionSun
+                    Dim lxx0 = CType(lLayer.ConnectionSun, System.Data.Common.DbConnection)
                     polozkaMenu = String.Format("{0} (MSSQLCE {1})", lxx0.DataSource, lxx0.ServerVersion).ToString
                 Case eSQLEngineType.MySQL
-                    Dim lxx0 = lLayer.ConnectionSun
+                    Dim lxx0 = CType(lLayer.ConnectionSun, System.Data.Common.DbConnection)
                     polozkaMenu = String.Format("{0} (MySQL {1})", lxx0.DataSource, lxx0.ServerVersion).ToString
                 Case eSQLEngineType.SQLite
-                    Dim lxx0 = lLayer.ConnectionSun
+                    Dim lxx0 = CType(lLayer.ConnectionSun, System.Data.Common.DbConnection)
                     polozkaMenu = String.Format("{0} (SQLite {1})", lxx0.DataSource, lxx0.ServerVersion).ToString
                 Case eSQLEngineType.PostgreSQL
-                    Dim lxx0 = lLayer.ConnectionSun
+                    Dim lxx0 = CType(lLayer.ConnectionSun, System.Data.Common.DbConnection)
                     polozkaMenu = String.Format("{0} (PostgreSQL {1})", lxx0.DataSource, lxx0.ServerVersion).ToString
                 Case Else
-                    Dim lxx0 = lLayer.ConnectionSun
+                    Dim lxx0 = CType(lLayer.ConnectionSun, System.Data.Common.DbConnection)
                     polozkaMenu = String.Format(My.Resources.MdiInyDatabazovyServer, lxx0.DataSource, lxx0.ServerVersion).ToString
             End Select
             ' For example, an environment named Main using SQLite file data.db at data version 12
