@@ -252,3 +252,21 @@ namespace DevExpress.XtraEditors.Controls
         }
     }
 }
+namespace DevExpress.Customization
+{
+    /// <summary>Picks a palette of the current skin; the choice becomes the application's palette.</summary>
+    public partial class SvgSkinPaletteSelector : Form
+    {
+        readonly ListBox palety = new ListBox { Dock = DockStyle.Fill, Name = "Palety" };
+        public SvgSkinPaletteSelector(Control owner)
+        {
+            Text = "Palette"; StartPosition = FormStartPosition.CenterParent; ClientSize = new Size(260, 300);
+            var skin = Skins.CommonSkins.GetSkin(LookAndFeel.UserLookAndFeel.Default);
+            foreach (var k in skin.CustomSvgPalettes) palety.Items.Add(k.Key.Name);
+            foreach (var n in skin.SvgPalettes.Keys) if (!palety.Items.Contains(n)) palety.Items.Add(n);
+            var ok = new Button { Text = "OK", DialogResult = DialogResult.OK, Dock = DockStyle.Bottom };
+            Controls.Add(palety); Controls.Add(ok); AcceptButton = ok;
+            ok.Click += (s, e) => { if (palety.SelectedItem is string p) LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(LookAndFeel.UserLookAndFeel.Default.SkinName, p); };
+        }
+    }
+}
