@@ -11,8 +11,14 @@ Public Enum EnumDefDir
     NastaveniaPouzivatela = 1
     ' Names other files of the program use for these members.
     Generel = Predvoleny
+    Docs = Predvoleny
+    Standard = Predvoleny
+    SpecDir = Predvoleny
+    Wcf = Predvoleny
+    Server = GlobalnyAdresar
+    Local = LokalnyAdresar
     ' The name Info.VyberDirDef starts from before the user picks (the default).
-    Pl = 0
+    Pl = Predvoleny
 End Enum
 
 ''' <summary>
@@ -36,6 +42,8 @@ Public Class Cesty
         DC
         DefSaund
         Wcf
+        Reporty
+        Other
     End Enum
 
     Private Shared _exe As String

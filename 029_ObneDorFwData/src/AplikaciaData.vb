@@ -1394,7 +1394,7 @@ Partial Public Class AplikaciaData
 	''' <summary>
 	''' Vráti názov tabulky podľa typu pre jednotné alebo množné číslo. <seealso cref="NazovTabulkyAttribute"/>
 	''' </summary>
-	Public Function NazovTabulky(uow As UnitOfWorkSun, Typ As Type, TypSlova As eTypSlova) As String
+	Public Function NazovTabulky(uow As UnitOfWorkSun, Typ As Type, Optional TypSlova As eTypSlova = eTypSlova.Jednotné) As String
 		Return NazovTabulky_(uow, Typ, TypSlova).Replace("_", " ")
 	End Function
 
@@ -1608,6 +1608,9 @@ Partial Public Class AplikaciaData
 		Update = 1
 		Upgrade = 2
 		Beta = 3
+		' Names the web update check (036 AktualizaciaZWebu) uses: a newer build within this upgrade, or the next upgrade.
+		VtomtoUpgrade = Update
+		VNajblizsomUpgrade = Upgrade
 	End Enum
 
 

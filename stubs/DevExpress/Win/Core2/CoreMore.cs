@@ -192,10 +192,6 @@ namespace DevExpress.Utils.Menu
         public void Show(object manager, Control control, Point pos) => ShowPopup(control, pos);
     }
 }
-namespace DevExpress.XtraGrid.Columns
-{
-    public partial class GridColumnSortInfoCollection { public void ClearSorting() { foreach (var i in ToArray()) if (i.Column != null) i.Column.SortOrder = Data.ColumnSortOrder.None; Clear(); } }
-}
 namespace DevExpress.XtraGrid.Views.Grid
 {
     public partial class GridRowInfoCollection { public DevExpress.XtraGrid.Views.Grid.ViewInfo.GridRowInfo GetInfoByHandle(int rowHandle) => this.FirstOrDefault(r => r.RowHandle == rowHandle); }
