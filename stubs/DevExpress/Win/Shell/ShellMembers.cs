@@ -270,3 +270,19 @@ namespace DevExpress.Customization
         }
     }
 }
+namespace DevExpress.XtraGrid.Columns
+{
+    public partial class GridColumnSortInfoCollection
+    {
+        /// <summary>Removes every sort: the columns lose their sort order and the list empties.</summary>
+        public void ClearSorting() { foreach (var i in ToArray()) if (i.Column != null) i.Column.SortOrder = Data.ColumnSortOrder.None; Clear(); }
+    }
+}
+namespace DevExpress.XtraBars
+{
+    public partial class LinkPersistInfo
+    {
+        public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string caption, bool beginGroup, bool mostRecentlyUsed, bool visible, int width)
+            : this(userDefine, item, caption, beginGroup, mostRecentlyUsed, visible, width, null, BarItemPaintStyle.Standard) { }
+    }
+}
