@@ -114,7 +114,7 @@ Public Class DialogEditSubor
                     If String.IsNullOrEmpty(_pripona) = False AndAlso BTextEditNazovSuboru.Text.IndexOf(_pripona) = -1 Then
                         BTextEditNazovSuboru.Text &= _pripona
                     End If
-                    BRichEditControl1.SaveDocument(dirName & "\\" & BTextEditNazovSuboru.Text, DocumentFormat.PlainText)
+                    BRichEditControl1.SaveDocument(dirName & "\\" & BTextEditNazovSuboru.Text, DevExpress.XtraRichEdit.DocumentFormat.PlainText)
                 End If
             End If
         Catch ex As Exception
@@ -126,7 +126,7 @@ Public Class DialogEditSubor
     End Sub
 
     Private Sub CreateFile(directoryName As String)
-        BRichEditControl1.SaveDocument(directoryName & "\\" & BTextEditNazovSuboru.Text, DocumentFormat.PlainText)
+        BRichEditControl1.SaveDocument(directoryName & "\\" & BTextEditNazovSuboru.Text, DevExpress.XtraRichEdit.DocumentFormat.PlainText)
     End Sub
 
     Private Sub DialogEditSubor_KeyUp(sender As Object, e As KeyEventArgs) Handles MyBase.KeyUp

@@ -22,7 +22,7 @@ Public Class InfoListZoznam
     Private Sub Inicializuj()
         ' Rows live only in an in-memory XPO store created per form, so the list is lost when this
         ' window is disposed. The schema for tInfoText is created on demand.
-        MemoryUow = New Data.UnitOfWorkSun(New Data.SimpleDataLayerSun(New DevExpress.Xpo.DB.InMemoryDataStore(DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)))
+        MemoryUow = New Data.UnitOfWorkSun(CType(New Data.SimpleDataLayerSun(New DevExpress.Xpo.DB.InMemoryDataStore(DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)), Data.IDataLayerSun))
         MemoryUow.AplikaciaData = Me.AplikaciaData
         ' ZobrazFilter casts the grid DataSource back to XPCollection, so it must stay this
         ' collection.

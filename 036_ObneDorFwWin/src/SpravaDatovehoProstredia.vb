@@ -483,7 +483,7 @@ Public Class SpravaDatovehoProstredia
             Return Nothing
         End If
 
-        Using prostredia As New XPCollectionSun(Of tDatoveProstredie)(pUow, Nothing)
+        Using prostredia As New XPCollectionSun(Of tDatoveProstredie)(pUow, CType(Nothing, DevExpress.Data.Filtering.CriteriaOperator))
             Dim xPrvyVhodnyPresny As tDatoveProstredie = Nothing
             Dim xDuplicita As Boolean = False
             For Each temp As tDatoveProstredie In prostredia
