@@ -230,7 +230,6 @@ Public Class SpolocneAppData
     Public Pravnik As Boolean
 
     ''' <summary>Switches of other customers' installations that the windows read (off unless set).</summary>
-    Public Bukna As Boolean
     Public Bachorik As Boolean
     Public Avecan As Boolean
     Public Mipek As Boolean

@@ -272,11 +272,6 @@ namespace DevExpress.Customization
 }
 namespace DevExpress.XtraGrid.Columns
 {
-    public partial class GridColumnSortInfoCollection
-    {
-        /// <summary>Removes every sort: the columns lose their sort order and the list empties.</summary>
-        public void ClearSorting() { foreach (var i in ToArray()) if (i.Column != null) i.Column.SortOrder = Data.ColumnSortOrder.None; Clear(); }
-    }
 }
 namespace DevExpress.XtraBars
 {
