@@ -44,6 +44,8 @@ Partial Public Class Cesty
         Wcf
         Reporty
         Other
+        Pivot
+        ZoznamNastaveniBIPivot
     End Enum
 
     Private Shared _exe As String

@@ -11,6 +11,7 @@ Public Enum InGrid
     ' Names other files of the program use for these members.
     YesIfPersistent = 1
     YesIfBased = 2
+    Show = Visible
 End Enum
 
 Public Enum eFormatField
@@ -42,4 +43,5 @@ Public Enum eTypSlova
     viacSlov = Množné
     PodlaTriedy = 2
     Mnozne = Množné
+    Zakladny = Jednotné
 End Enum
