@@ -22,5 +22,7 @@ Public Interface IPanelStlpce
     Property StlpcePostFix As String
     Property PomObjectType As Type
     Property Oid As String
+    ''' <summary>The data environment of the panel whose columns are set up.</summary>
+    Property Aplikaciadata As AplikaciaData
 
 End Interface

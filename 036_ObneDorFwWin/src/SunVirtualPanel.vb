@@ -16,7 +16,7 @@ Public Class SunVirtualPanel
     ''' <summary>
     ''' Not part of IPanelStlpce.
     ''' </summary>
-    Public Property Aplikaciadata As AplikaciaData
+    Public Property Aplikaciadata As AplikaciaData Implements IPanelStlpce.Aplikaciadata
     Public Property DataTypeCollection As Type Implements IPanelStlpce.DataTypeCollection
     Public Property StlpcePostFix As String Implements IPanelStlpce.StlpcePostFix
     Public Property Oid As String Implements IPanelStlpce.Oid

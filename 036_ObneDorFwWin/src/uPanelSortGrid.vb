@@ -22,7 +22,7 @@ Public Class uPanelSortGrid
     Private xpcolctionObnedor As XPBaseCollection
     Public Property PomObjectType As Type Implements IPanelStlpce.PomObjectType
     Private TypDatabazy As Type = Nothing
-    Public Property Aplikaciadata As AplikaciaData
+    Public Property Aplikaciadata As AplikaciaData Implements IPanelStlpce.Aplikaciadata
     Public Property FormatColumnsDict As Dictionary(Of String, String) Implements IPanelStlpce.FormatColumnsDict
     Public Property ChangeColumnsDict As Dictionary(Of String, ChangeSunColumn) Implements IPanelStlpce.ChangeColumnsDict
     Public Property MaSumary As Boolean = False Implements IPanelStlpce.MaSumary
