@@ -318,6 +318,8 @@ namespace DevExpress.XtraGrid
     /// <summary>A summary of a column or of a group: its kind, field, format and value.</summary>
     public partial class GridSummaryItem
     {
+        /// <summary>For a group summary: the column under which it is shown in the group footer.</summary>
+        public Columns.GridColumn ShowInGroupColumnFooter { get; set; }
         public SummaryItemType SummaryType { get; set; } = SummaryItemType.None;
         public string FieldName { get; set; }
         public string DisplayFormat { get; set; }

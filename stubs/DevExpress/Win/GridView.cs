@@ -72,7 +72,6 @@ namespace DevExpress.XtraGrid.Views.Grid
     {
         public GridGroupSummaryItem() { }
         public GridGroupSummaryItem(SummaryItemType type, string fieldName, GridColumn showInColumn, string displayFormat) : base(type, fieldName, displayFormat) { ShowInGroupColumnFooter = showInColumn; }
-        public GridColumn ShowInGroupColumnFooter { get; set; }
     }
     public partial class GridGroupSummaryItemCollection : List<GridSummaryItem>
     {
@@ -478,7 +477,7 @@ namespace DevExpress.XtraGrid.Views.Grid
     public enum VirtualMasterDetailMode2 { }
     public partial class FormatRuleExpressionEditorEventArgs : EventArgs { public object Form { get; set; } public object ExpressionEditor { get; set; } }
     public partial class FormatRuleManagerFormEventArgs : EventArgs { public Form Form { get; set; } }
-    public partial class GridViewInfoOld_ : BaseViewInfo
+    public partial class GridViewInfoOld_ : Base.ViewInfo.ColumnViewInfo
     {
         public virtual int MinRowHeight => 20;
         public GridViewInfoOld_(GridView v) { View = v; }

@@ -412,3 +412,38 @@ namespace DevExpress.XtraGrid.Views.Base
         public virtual void CheckRecreateDataController(object detailList) => CheckRecreateDataController();
     }
 }
+namespace DevExpress.XtraGrid.Views.Base.ViewInfo
+{
+    /// <summary>Drawn state of a column view: its filter panel and the painter that draws it.</summary>
+    public partial class ColumnViewInfo : BaseViewInfo
+    {
+        public ColumnViewInfo() { }
+        public Utils.Drawing.ObjectInfoArgs FilterPanel { get; set; } = new Utils.Drawing.ObjectInfoArgs();
+        public Utils.Drawing.ObjectPainter FilterPanelPainter { get; set; } = new Utils.Drawing.ObjectPainter();
+    }
+}
+namespace DevExpress.Utils.Drawing
+{
+    public partial class ObjectPainter
+    {
+        public static void DrawObject(GraphicsCache cache, ObjectPainter painter, ObjectInfoArgs e) => ObjectPainterHelper.DrawObject(cache, painter, e);
+    }
+    public partial class HeaderObjectInfoArgs { public List<DrawElementInfo> InnerElements { get; } = new List<DrawElementInfo>(); }
+}
+namespace DevExpress.XtraGrid.Views.Grid
+{
+    public enum IndicatorKind { Header, Row, Footer, Group, Band, Detail, RowFooter }
+    public enum HeaderPositionKind { Left, Center, Right, Special }
+    public partial class IndicatorObjectInfoArgs { public IndicatorKind Kind { get; set; } = IndicatorKind.Row; public HeaderPositionKind HeaderPosition { get; set; } }
+    public partial class RowIndicatorCustomDrawEventArgs { public Utils.Drawing.ObjectPainter Painter { get; set; } = new Utils.Drawing.ObjectPainter(); }
+}
+namespace DevExpress.XtraEditors.Controls
+{
+    /// <summary>Texts of the editors' own menus and dialogs (the format rule ones are the grid column menu's).</summary>
+    public enum StringId { FormatRules, FormatRuleManager, FormatRuleMenuItemClearRules, FormatRuleMenuItemClearColumnRules }
+}
+namespace DevExpress.XtraEditors
+{
+    public partial class BaseButton { public bool FocusOnMouseDown { get; set; } = true; }
+    public partial class CheckEdit { public bool AutoSizeInLayoutControl { get; set; } }
+}
