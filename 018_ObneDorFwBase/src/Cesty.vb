@@ -19,6 +19,10 @@ Public Enum EnumDefDir
     Local = LokalnyAdresar
     ' The name Info.VyberDirDef starts from before the user picks (the default).
     Pl = Predvoleny
+    ' Names other files of the program use for these members.
+    LocAppData = Usr
+    Šablóny = Predvoleny
+    tDirZdroj = Predvoleny
 End Enum
 
 ''' <summary>

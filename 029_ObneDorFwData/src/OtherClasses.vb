@@ -44,4 +44,6 @@ Public Enum eTypSlova
     PodlaTriedy = 2
     Mnozne = Množné
     Zakladny = Jednotné
+    ' Names other files of the program use for these members.
+    tabtext = Jednotné
 End Enum

@@ -73,6 +73,9 @@ Public Enum EditMod
     Kopia = 3
     ' Names other files of the program use for these members.
     Edit = Oprava
+    ' Names other files of the program use for these members.
+    Vymaz = 4
+    showEditNode = Prezeranie
 End Enum
 
 Public Enum FindMode
@@ -374,4 +377,10 @@ Public Enum Moznosti
     Skryt = -1
     Predvolene = 0
     Zobrazit = 1
+End Enum
+
+''' <summary>What an item of the full-text result menu does: edit the found record, or go to it in its list.</summary>
+Public Enum e_menutag
+    editnode = 0
+    prejschodnaZaznam = 1
 End Enum
