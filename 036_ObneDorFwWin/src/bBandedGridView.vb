@@ -196,7 +196,7 @@ Public Class bBandedGridView
     Private Sub ZmenaRozlozenia()
         ' A grid inside a uPanelGrid reports to that panel's ParentForm. If that form is not a
         ' bXtraForm, nothing is sent, with no fallback to FindForm.
-        Dim tempParrent As Control = Me.GridControl.Parent
+        Dim tempParrent As System.Windows.Forms.Control = Me.GridControl.Parent
         If TypeOf tempParrent Is uPanelGrid Then
             If TypeOf CType(tempParrent, uPanelGrid).ParentForm Is bXtraForm Then CType(CType(tempParrent, uPanelGrid).ParentForm, bXtraForm).MenilRozlozenie()
         Else

@@ -447,3 +447,35 @@ namespace DevExpress.XtraEditors
     public partial class BaseButton { public bool FocusOnMouseDown { get; set; } = true; }
     public partial class CheckEdit { public bool AutoSizeInLayoutControl { get; set; } }
 }
+namespace DevExpress.XtraGrid.Views.Base
+{
+    public partial class BaseView
+    {
+        Handler.BaseViewHandler handler;
+        /// <summary>The view's input handler (keys), as the view's registrator makes it.</summary>
+        protected Handler.BaseViewHandler Handler => handler ?? (handler = new Handler.BaseViewHandler(this));
+    }
+}
+namespace DevExpress.XtraLayout
+{
+    /// <summary>Finds the controls of a layout in their tab order.</summary>
+    public partial class LayoutFocusHelper
+    {
+        readonly LayoutControl owner;
+        public LayoutFocusHelper(LayoutControl owner) { this.owner = owner; }
+        /// <summary>The first control of the layout that can take the focus.</summary>
+        public Control GetFirstControl()
+        {
+            Control first = null;
+            foreach (Control c in owner.Controls) if (c.CanSelect || (c.Visible && c.TabStop)) if (first == null || c.TabIndex < first.TabIndex) first = c;
+            return first;
+        }
+    }
+    public partial class LayoutControl
+    {
+        LayoutFocusHelper focusHelper;
+        public LayoutFocusHelper FocusHelper => focusHelper ?? (focusHelper = new LayoutFocusHelper(this));
+        /// <summary>The layout control has been created and laid out.</summary>
+        public bool IsInitialized => Created;
+    }
+}
