@@ -414,11 +414,17 @@ namespace DevExpress.XtraGrid.Views.Base
 }
 namespace DevExpress.XtraGrid.Views.Base.ViewInfo
 {
+    /// <summary>The filter panel's parts: its text and its customize button.</summary>
+    public partial class GridFilterPanelInfoArgs : Utils.Drawing.ObjectInfoArgs
+    {
+        public Rectangle TextBounds { get; set; }
+        public Utils.Drawing.ObjectInfoArgs CustomizeButtonInfo { get; set; } = new Utils.Drawing.ObjectInfoArgs();
+    }
     /// <summary>Drawn state of a column view: its filter panel and the painter that draws it.</summary>
     public partial class ColumnViewInfo : BaseViewInfo
     {
         public ColumnViewInfo() { }
-        public Utils.Drawing.ObjectInfoArgs FilterPanel { get; set; } = new Utils.Drawing.ObjectInfoArgs();
+        public GridFilterPanelInfoArgs FilterPanel { get; set; } = new GridFilterPanelInfoArgs();
         public Utils.Drawing.ObjectPainter FilterPanelPainter { get; set; } = new Utils.Drawing.ObjectPainter();
     }
 }
