@@ -46,10 +46,10 @@ Public Class MapyPivotTesty
     <Fact>
     Public Sub PivotForm_SuctyPodlaSkupinARozlozenie()
         Using p As New ShellProstredie()
-            p.AppData.NastavDefaultDataLayerSun(SQLiteConnectionProvider.GetConnectionString(Path.Combine(p.Adresar, "bi.db")), AutoCreateOption.DatabaseAndSchema)
+            p.AppData.NastavDefaultDataLayerSun(DevExpress.Xpo.DB.SQLiteConnectionProvider.GetConnectionString(Path.Combine(p.Adresar, "bi.db")), DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)
             Using uow As New UnitOfWorkSun(p.AppData)
                 Dim stlpce As New XPCollection(Of tStlpec)(uow)
-                stlpce.Add(New tStlpec(uow) With {.StlpecSQL = "Suma", .Nazov = "Suma spolu", .TypPola = "System.Decimal", .FormatPola = "n2"})
+                stlpce.Add(New tStlpec(uow) With {.StlpecSQL = "Suma", .GridCaptionSK = "Suma spolu", .TypPola = "System.Decimal", .FormatPola = "n2"})
                 Dim t As New DataTable()
                 t.Columns.Add("Region", GetType(String))
                 t.Columns.Add("Rok", GetType(Integer))
@@ -68,9 +68,9 @@ Public Class MapyPivotTesty
                     g.Fields("Rok").Area = DevExpress.XtraPivotGrid.PivotArea.ColumnArea
                     g.Fields("Suma").Area = DevExpress.XtraPivotGrid.PivotArea.DataArea
                     g.RefreshData()
-                    Assert.Equal(11D, g.GetCellValue({2023}, {"Západ"}, g.Fields("Suma")))
-                    Assert.Equal(16D, g.GetCellValue(Nothing, {"Západ"}, g.Fields("Suma")))
-                    Assert.Equal(23D, g.GetCellValue(Nothing, Nothing, g.Fields("Suma")))
+                    Assert.Equal(11D, CDec(g.GetCellValue(New Object() {2023}, New Object() {"Západ"}, g.Fields("Suma"))))
+                    Assert.Equal(16D, CDec(g.GetCellValue(Nothing, New Object() {"Západ"}, g.Fields("Suma"))))
+                    Assert.Equal(23D, CDec(g.GetCellValue(Nothing, Nothing, g.Fields("Suma"))))
                     f.UPanelPivot1.SpravcaRozlozeni.SaveToXml(subor, True)
                 End Using
 
@@ -81,7 +81,7 @@ Public Class MapyPivotTesty
                     Dim g = f.UPanelPivot1.BPivotGrid
                     Assert.Equal(DevExpress.XtraPivotGrid.PivotArea.RowArea, g.Fields("Region").Area)
                     Assert.Equal("Suma spolu", g.Fields("Suma").Caption)
-                    Assert.Equal(7D, g.GetCellValue({2023}, {"Východ"}, g.Fields("Suma")))
+                    Assert.Equal(7D, CDec(g.GetCellValue(New Object() {2023}, New Object() {"Východ"}, g.Fields("Suma"))))
                 End Using
             End Using
         End Using
