@@ -32,6 +32,16 @@ namespace DevExpress.XtraEditors
         public event LookUpEditAutoSuggestEventHandler AutoSuggest;
         public event LookUpEditAutoSuggestCompleteEventHandler AutoSuggestComplete;
         CancellationTokenSource suggestCancel;
+        bool suggestHooked;
+
+        /// <summary>In auto-suggest mode, each text the user types is handed to RunAutoSuggest.</summary>
+        protected override void OnHandleCreated(EventArgs e)
+        {
+            base.OnHandleCreated(e);
+            if (suggestHooked || Combo == null) return;
+            suggestHooked = true;
+            Combo.TextUpdate += (s, a) => { if (Properties.SearchMode == SearchMode.AutoSuggest) RunAutoSuggest(Combo.Text); };
+        }
 
         /// <summary>Asks the AutoSuggest handlers for the items matching the text and shows them as the list.</summary>
         public void RunAutoSuggest(string text)
