@@ -142,4 +142,49 @@ Public Module Subory
         Dim verzia = FileVersionInfo.GetVersionInfo(cesta).FileVersion
         Return String.Format("{0} {1:dd.MM.yyyy HH:mm}", verzia, File.GetLastWriteTime(cesta))
     End Function
+    ''' <summary> Ako sa dá do súboru zapisovať (pre zámky zdrojového riadenia); mená sú tie, ktoré používa 036. </summary>
+    Public Enum eTypReadOnly
+        nazapisovanie = 0
+        JeReadOnly = 1
+        readonly_ = 1
+        [ReadOnly] = 1
+        Neexistuje = 2
+        nefunguje = 2
+    End Enum
+
+    ''' <summary> Súbor neexistuje, je len na čítanie, alebo sa doň dá zapisovať. </summary>
+    Public Function JeSuborReadOnly(ByVal pSubor As String) As eTypReadOnly
+        If String.IsNullOrEmpty(pSubor) OrElse Not File.Exists(pSubor) Then Return eTypReadOnly.Neexistuje
+        If (File.GetAttributes(pSubor) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then Return eTypReadOnly.JeReadOnly
+        Return eTypReadOnly.nazapisovanie
+    End Function
+
+    ''' <summary> Názov súboru, v ktorom je každý nepoužiteľný znak nahradený znakom pNahrada. </summary>
+    Public Function VratKorektnyNazovSuboru(ByVal pNazov As String, ByVal pNahrada As Char) As String
+        If String.IsNullOrEmpty(pNazov) Then Return pNazov
+        Dim zlé = Path.GetInvalidFileNameChars()
+        Return New String(pNazov.Select(Function(c) If(zlé.Contains(c), pNahrada, c)).ToArray())
+    End Function
+
+    ''' <summary>
+    ''' Ikona druhu súboru (16×16) podľa prípony: list papiera s jej prvým písmenom (asociované
+    ''' ikony systému tu nie sú); priečinok bez prípony.
+    ''' </summary>
+    Public Function TypSuboruIkona(ByVal pPripona As String) As Image
+        Dim bmp As New Bitmap(16, 16)
+        Using g = Graphics.FromImage(bmp)
+            Dim znak = If(pPripona, "").TrimStart("."c)
+            If znak.Length = 0 Then
+                g.FillRectangle(Brushes.Goldenrod, 1, 4, 14, 10)
+            Else
+                g.FillRectangle(Brushes.White, 2, 1, 12, 14)
+                g.DrawRectangle(Pens.Gray, 2, 1, 11, 13)
+                Using f As New Font(FontFamily.GenericSansSerif, 6.5F)
+                    g.DrawString(znak.Substring(0, 1).ToUpperInvariant(), f, Brushes.SteelBlue, 3, 3)
+                End Using
+            End If
+        End Using
+        Return bmp
+    End Function
+
 End Module

@@ -38,6 +38,14 @@ namespace DevExpress.XtraReports.UI
         public bool UseBorderDashStyle { get; set; } = true;
     }
 
+    public partial class XRControlScripts
+    {
+        public string OnBeforePrint { get; set; } = "";
+        public string OnAfterPrint { get; set; } = "";
+        public string OnPrintOnPage { get; set; } = "";
+        public string OnDataSourceDemanded { get; set; } = "";
+    }
+
     /// <summary>Binds a property of a control (Text, ImageUrl...) to a data member of the row or to a parameter.</summary>
     public partial class XRBinding
     {
@@ -90,6 +98,8 @@ namespace DevExpress.XtraReports.UI
         public TextAlignment TextAlignment { get; set; } = TextAlignment.TopLeft;
         public StylePriority StylePriority { get; } = new StylePriority();
         public XRBindingCollection DataBindings { get; } = new XRBindingCollection();
+        /// <summary>Names of the report-script procedures for the control's events (kept; this stand-in runs no scripts).</summary>
+        public XRControlScripts Scripts { get; } = new XRControlScripts();
         public XRControlCollection Controls { get; }
         public bool Visible { get; set; } = true;
         public bool CanGrow { get; set; } = true;
@@ -256,6 +266,13 @@ namespace DevExpress.XtraReports.UI
     {
         public object DataSource { get; set; }
         public string DataMember { get; set; } = "";
+        internal object currentRow;
+        /// <summary>The data row being laid out (during CreateDocument).</summary>
+        public object GetCurrentRow() => currentRow;
+        public object GetCurrentColumnValue(string columnName) => ReportLayouter.DataValue(currentRow, columnName);
+        public T GetCurrentColumnValue<T>(string columnName) { var v = GetCurrentColumnValue(columnName); return v == null || v is DBNull ? default(T) : v is T t ? t : (T)Convert.ChangeType(v, typeof(T)); }
+        public int CurrentRowIndex { get; internal set; } = -1;
+        public int RowCount { get; internal set; }
     }
 
     public partial class XtraReport : XtraReportBase
@@ -391,5 +408,17 @@ namespace DevExpress.XtraReports.Configuration
         public static Settings Default { get; } = new Settings();
         public bool AllowCodeDomLayoutDeserialization { get; set; }
         public UserDesignerOptions UserDesignerOptions { get; } = new UserDesignerOptions();
+    }
+}
+
+namespace DevExpress.XtraReports.Security
+{
+    public enum ExecutionMode { Unrestricted, Deny }
+    /// <summary>Whether report scripts may run (this stand-in runs no report scripts at all).</summary>
+    public partial class ScriptPermissionManager
+    {
+        public ScriptPermissionManager(ExecutionMode mode) { ExecutionMode = mode; }
+        public static ScriptPermissionManager GlobalInstance { get; set; } = new ScriptPermissionManager(ExecutionMode.Unrestricted);
+        public ExecutionMode ExecutionMode { get; }
     }
 }
