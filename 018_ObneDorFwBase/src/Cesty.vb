@@ -26,7 +26,7 @@ End Enum
 ''' (pod dočasným priečinkom systému); vracajú sa s oddeľovačom na konci a pri prvom
 ''' použití sa vytvoria.
 ''' </summary>
-Public Class Cesty
+Partial Public Class Cesty
 
     ''' <summary> Druhy predvolených priečinkov (podpriečinky pod Default). </summary>
     Public Enum eTypDefault
@@ -42,10 +42,10 @@ Public Class Cesty
         DC
         DefSaund
         Wcf
-        Pivot
-        ZoznamNastaveniBIPivot
         Reporty
         Other
+        Pivot
+        ZoznamNastaveniBIPivot
     End Enum
 
     Private Shared _exe As String
