@@ -409,6 +409,24 @@ namespace DevExpress.XtraScheduler
             var e = new PopupMenuShowingEventArgs(menu);
             PopupMenuShowing?.Invoke(this, e);
         }
+        /// <summary>Keeps the active view, grouping, start date, the behaviour options and the day views' work time in an XML file.</summary>
+        public void SaveLayoutToXml(string xmlFile) =>
+            new System.Xml.Linq.XElement("SchedulerLayout",
+                new System.Xml.Linq.XAttribute("ActiveViewType", ActiveViewType), new System.Xml.Linq.XAttribute("GroupType", GroupType),
+                new System.Xml.Linq.XAttribute("Start", Start.ToString("o")), new System.Xml.Linq.XAttribute("UseAsyncMode", OptionsBehavior.UseAsyncMode),
+                new System.Xml.Linq.XAttribute("DayWorkStart", DayView.WorkTime.Start), new System.Xml.Linq.XAttribute("DayWorkEnd", DayView.WorkTime.End),
+                new System.Xml.Linq.XAttribute("WorkWeekWorkStart", WorkWeekView.WorkTime.Start), new System.Xml.Linq.XAttribute("WorkWeekWorkEnd", WorkWeekView.WorkTime.End)).Save(xmlFile);
+        public void RestoreLayoutFromXml(string xmlFile)
+        {
+            var e = System.Xml.Linq.XElement.Load(xmlFile);
+            string A(string n) => (string)e.Attribute(n);
+            if (A("GroupType") != null) GroupType = (SchedulerGroupType)Enum.Parse(typeof(SchedulerGroupType), A("GroupType"));
+            if (A("Start") != null) Start = DateTime.Parse(A("Start"), null, System.Globalization.DateTimeStyles.RoundtripKind);
+            if (A("UseAsyncMode") != null) OptionsBehavior.UseAsyncMode = bool.Parse(A("UseAsyncMode"));
+            if (A("DayWorkStart") != null) DayView.WorkTime = new WorkTimeInterval(TimeSpan.Parse(A("DayWorkStart")), TimeSpan.Parse(A("DayWorkEnd")));
+            if (A("WorkWeekWorkStart") != null) WorkWeekView.WorkTime = new WorkTimeInterval(TimeSpan.Parse(A("WorkWeekWorkStart")), TimeSpan.Parse(A("WorkWeekWorkEnd")));
+            if (A("ActiveViewType") != null) ActiveViewType = (SchedulerViewType)Enum.Parse(typeof(SchedulerViewType), A("ActiveViewType"));
+        }
         public object GetService(Type serviceType) => services.GetService(serviceType);
         public void AddService(Type serviceType, object service) => services.AddService(serviceType, service);
         public void RemoveService(Type serviceType) => services.RemoveService(serviceType);
