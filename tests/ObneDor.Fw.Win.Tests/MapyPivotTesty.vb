@@ -25,6 +25,8 @@ Public Class MapyPivotTesty
                 panel.Vyhladat("Košice")
                 Assert.Single(najdene)
                 Assert.Equal(21.2611, najdene(0).Location.Longitude, 4)
+                ' The place found is shown as a pin (a stop, as route planning is on); the map starts anew for the route.
+                panel.MapaVymazatVsetko()
 
                 panel.PushPinNakreslit(New DevExpress.XtraMap.LocationInformation(New DevExpress.XtraMap.GeoPoint(48.1486, 17.1077), "city", "Bratislava", Nothing), True)
                 panel.PushPinNakreslit(najdene(0), True)
