@@ -199,7 +199,44 @@ namespace DevExpress.XtraCharts
         public ChartOptionsPrint OptionsPrint { get; } = new ChartOptionsPrint();
         public PivotGridDataSourceOptions PivotGridDataSourceOptions { get; } = new PivotGridDataSourceOptions();
         object dataSource;
-        public object DataSource { get => dataSource; set { dataSource = value; Bind(); } }
+        public object DataSource
+        {
+            get => dataSource;
+            set
+            {
+                if (dataSource is XtraPivotGrid.PivotGridControl old) old.DataSourceChanged -= PivotChanged;
+                dataSource = value;
+                if (value is XtraPivotGrid.PivotGridControl p) { p.DataSourceChanged += PivotChanged; BindPivot(p); } else Bind();
+            }
+        }
+        void PivotChanged(object sender, EventArgs e) => BindPivot((XtraPivotGrid.PivotGridControl)sender);
+
+        /// <summary>
+        /// A chart bound to a pivot grid: a series for each data column of the pivot (column values and data field), a point
+        /// for each row of row values; grand totals only as PivotGridDataSourceOptions asks. The series follow SeriesTemplate's view.
+        /// </summary>
+        void BindPivot(XtraPivotGrid.PivotGridControl p)
+        {
+            var t = p.ToDataTable();
+            int head = p.RowHeaderColumns;
+            Series.Clear();
+            for (int c = head; c < t.Columns.Count; c++)
+            {
+                var name = t.Columns[c].ColumnName;
+                if (name.StartsWith(XtraPivotGrid.PivotGridControl.GrandTotalText) && !PivotGridDataSourceOptions.RetrieveColumnGrandTotals) continue;
+                var s = new Series(name, SeriesTemplate.ViewType);
+                foreach (DataRow r in t.Rows)
+                {
+                    var arg = string.Join(" | ", Enumerable.Range(0, head).Select(i => Convert.ToString(r[i])).Where(x => x.Length > 0));
+                    if (arg.StartsWith(XtraPivotGrid.PivotGridControl.GrandTotalText) && !PivotGridDataSourceOptions.RetrieveRowGrandTotals) continue;
+                    var v = r[c];
+                    s.Points.Add(new SeriesPoint(arg, v is DBNull || v == null ? 0 : Convert.ToDouble(v)));
+                }
+                Series.Add(s);
+            }
+            BoundDataChanged?.Invoke(this, EventArgs.Empty);
+            Invalidate();
+        }
         public event EventHandler BoundDataChanged;
         public void BeginInit() { }
         public void EndInit() { }

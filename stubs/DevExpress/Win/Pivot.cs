@@ -424,7 +424,7 @@ namespace DevExpress.XtraPivotGrid
         public PivotDrillDownDataSource CreateDrillDownDataSource() => new PivotDrillDownDataSource(Result.All, SourceProperties());
 
         // ---- showing ----
-        int RowHeaderColumns => Math.Max(1, Result.RowFields.Count);
+        internal int RowHeaderColumns => Math.Max(1, Result.RowFields.Count);
         Point? ToCell(int gridColumn, int gridRow)
         {
             int c = gridColumn - RowHeaderColumns;
@@ -433,6 +433,7 @@ namespace DevExpress.XtraPivotGrid
         }
         internal IList<Point> SelectedCellPoints() => view.SelectedCells.Cast<DataGridViewCell>().Select(c => ToCell(c.ColumnIndex, c.RowIndex)).Where(p => p.HasValue).Select(p => p.Value).ToList();
 
+        internal const string GrandTotalText = "Grand Total";
         /// <summary>The pivot as a table: the row field values, then per column key and data field a column, then the grand totals.</summary>
         public DataTable ToDataTable()
         {
@@ -443,7 +444,7 @@ namespace DevExpress.XtraPivotGrid
             for (int c = 0; c < r.ColumnCount; c++)
             {
                 int ci = c / dcount; var df = r.DataFieldOf(c);
-                string head = ci < r.ColumnKeys.Count ? string.Join(" | ", r.ColumnKeys[ci].Select(Convert.ToString)) : "Grand Total";
+                string head = ci < r.ColumnKeys.Count ? string.Join(" | ", r.ColumnKeys[ci].Select(Convert.ToString)) : GrandTotalText;
                 if (df != null && (r.DataFields.Count > 1 || string.IsNullOrEmpty(head))) head = (head.Length > 0 ? head + " | " : "") + df;
                 var name = head; int n = 1; while (t.Columns.Contains(name)) name = head + " (" + (++n) + ")";
                 t.Columns.Add(name, typeof(object));
@@ -452,8 +453,8 @@ namespace DevExpress.XtraPivotGrid
             for (int i = 0; i < rows; i++)
             {
                 var row = t.NewRow(); int k = 0;
-                if (r.RowFields.Count == 0) row[k++] = i < r.RowKeys.Count ? "" : "Grand Total";
-                else for (int j = 0; j < r.RowFields.Count; j++) row[k++] = i < r.RowKeys.Count ? Convert.ToString(r.RowKeys[i][j]) : (j == 0 ? "Grand Total" : "");
+                if (r.RowFields.Count == 0) row[k++] = i < r.RowKeys.Count ? "" : GrandTotalText;
+                else for (int j = 0; j < r.RowFields.Count; j++) row[k++] = i < r.RowKeys.Count ? Convert.ToString(r.RowKeys[i][j]) : (j == 0 ? GrandTotalText : "");
                 for (int c = 0; c < r.ColumnCount; c++) row[k++] = GetCellValue(c, i) ?? DBNull.Value;
                 t.Rows.Add(row);
             }
