@@ -42,7 +42,7 @@ Public Class MapyPivotTesty
 
     ''' <summary>
     ''' A BI overview's table in the pivot form: region in rows, year in columns, amount as data gives
-    ''' the sums per region and year and the grand total; the layout saved and read into a new form
+    ''' the sums per region and year, the grand total and the chart of them; the layout saved and read into a new form
     ''' puts the fields back and names them from the overview's columns.
     ''' </summary>
     <Fact>
@@ -73,6 +73,9 @@ Public Class MapyPivotTesty
                     Assert.Equal(11D, CDec(g.GetCellValue(New Object() {2023}, New Object() {"Západ"}, g.Fields("Suma"))))
                     Assert.Equal(16D, CDec(g.GetCellValue(Nothing, New Object() {"Západ"}, g.Fields("Suma"))))
                     Assert.Equal(23D, CDec(g.GetCellValue(Nothing, Nothing, g.Fields("Suma"))))
+                    ' The panel's chart shows the pivot: a series per year, a point per region.
+                    Dim rok2023 = f.UPanelPivot1.ChartControl1.Series("2023")
+                    Assert.Equal(11.0, rok2023.Points.Cast(Of DevExpress.XtraCharts.SeriesPoint)().Single(Function(b) CStr(b.Argument) = "Západ").Values(0))
                     f.UPanelPivot1.SpravcaRozlozeni.SaveToXml(subor, True)
                 End Using
 
