@@ -1,7 +1,8 @@
 // Stands in for the map web services the map panels ask (place search and reverse geocoding in the Nominatim JSON form,
 // routes in the OSRM JSON form) on 127.0.0.1 and a free port. It knows the places it is given; a search finds those
 // whose name holds the words asked, reverse geocoding the nearest place, and a route goes straight from waypoint to
-// waypoint with great-circle lengths and a speed per profile (driving 50 km/h, foot 5 km/h).
+// waypoint with great-circle lengths and a speed per profile (driving 50 km/h, foot 5 km/h). It also answers as the
+// places service the address editors ask (POST places:autocomplete, GET places/{id}) from the same places.
 using System;
 using System.Collections.Generic;
 using System.Globalization;
@@ -21,6 +22,8 @@ namespace MapServices
         public string Type { get; set; } = "city";
         public string Road { get; set; } = "";
         public string City { get; set; } = "";
+        public string PostalCode { get; set; } = "";
+        public string Country { get; set; } = "";
     }
 
     public sealed class MapServiceHost : IDisposable
@@ -51,7 +54,9 @@ namespace MapServices
                 try
                 {
                     lock (Requests) Requests.Add(c.Request.Url.PathAndQuery);
-                    var body = Answer(c.Request.Url.AbsolutePath.Trim('/'), c.Request.QueryString, out int status);
+                    string sent = "";
+                    if (c.Request.HasEntityBody) using (var r = new System.IO.StreamReader(c.Request.InputStream, Encoding.UTF8)) sent = r.ReadToEnd();
+                    var body = Answer(Uri.UnescapeDataString(c.Request.Url.AbsolutePath.Trim('/')), c.Request.QueryString, sent, out int status);
                     var b = Encoding.UTF8.GetBytes(body);
                     c.Response.StatusCode = status; c.Response.ContentType = "application/json; charset=utf-8";
                     c.Response.OutputStream.Write(b, 0, b.Length);
@@ -73,15 +78,37 @@ namespace MapServices
             return 2 * r * Math.Atan2(Math.Sqrt(a), Math.Sqrt(1 - a));
         }
 
-        string Answer(string path, System.Collections.Specialized.NameValueCollection q, out int status)
+        static IEnumerable<Place> Matching(IEnumerable<Place> places, string text)
+        {
+            var words = (text ?? "").Split(new[] { ' ', ',' }, StringSplitOptions.RemoveEmptyEntries);
+            return places.Where(p => words.Length > 0 && words.All(w => p.Name.IndexOf(w, StringComparison.CurrentCultureIgnoreCase) >= 0));
+        }
+
+        string Answer(string path, System.Collections.Specialized.NameValueCollection q, string sent, out int status)
         {
             status = 200;
             List<Place> places; lock (Places) places = Places.ToList();
+            if (path == "places:autocomplete")
+            {
+                var m = System.Text.RegularExpressions.Regex.Match(sent, "\"input\"\\s*:\\s*\"((?:[^\"\\\\]|\\\\.)*)\"");
+                var input = m.Success ? m.Groups[1].Value.Replace("\\\"", "\"").Replace("\\\\", "\\") : "";
+                var found = Matching(places, input).Select(p => "{\"placePrediction\":{\"placeId\":\"p" + places.IndexOf(p) + "\",\"text\":{\"text\":" + S(p.Name) + "}}}");
+                return "{\"suggestions\":[" + string.Join(",", found) + "]}";
+            }
+            if (path.StartsWith("places/"))
+            {
+                int i = int.TryParse(path.Substring(8), out var n) ? n : -1;
+                if (!path.StartsWith("places/p") || i < 0 || i >= places.Count) { status = 404; return "{\"error\":{\"code\":404}}"; }
+                var p = places[i];
+                var comps = new List<string>();
+                void C(string text, string type) { if (!string.IsNullOrEmpty(text)) comps.Add("{\"longText\":" + S(text) + ",\"types\":[\"" + type + "\"]}"); }
+                C(p.Road, "route"); C(p.City, "locality"); C(p.PostalCode, "postal_code"); C(p.Country, "country");
+                return "{\"id\":\"p" + i + "\",\"formattedAddress\":" + S(p.Name) + ",\"location\":{\"latitude\":" + F(p.Lat) + ",\"longitude\":" + F(p.Lon) + "},\"addressComponents\":[" + string.Join(",", comps) + "]}";
+            }
             if (path == "search")
             {
-                var words = (q["q"] ?? "").Split(new[] { ' ', ',' }, StringSplitOptions.RemoveEmptyEntries);
                 int limit = int.TryParse(q["limit"], out var n) ? n : 10;
-                var found = places.Where(p => words.Length > 0 && words.All(w => p.Name.IndexOf(w, StringComparison.CurrentCultureIgnoreCase) >= 0)).Take(limit);
+                var found = Matching(places, q["q"]).Take(limit);
                 return "[" + string.Join(",", found.Select(Json)) + "]";
             }
             if (path == "reverse")
