@@ -34,11 +34,11 @@ Partial Public Class SqlManager
 
         Try
             If sender Is MenuDefinicia Then
-                Dim definicia = Await Task.Run(Function() nastrojeDb.DefinicaSql(pms, objekt))
+                Dim definicia = Await Task.Run(Function() nastrojeDb.Definicia(pms, objekt))
                 NovyDokument(definicia, objekt.Nazov & " definícia", Nothing)
 
             ElseIf {MenuSelect, MenuGenInsert, MenuGenUpdate, MenuGenDelete}.Contains(TryCast(sender, ToolStripMenuItem)) Then
-                Dim stlpce = Await Task.Run(Function() nastrojeDb.StlpceTabulky(pms, objekt))
+                Dim stlpce = Await Task.Run(Function() nastrojeDb.Stlpce(pms, objekt))
                 Dim postfix = If(sender Is MenuSelect, "SELECT",
                       If(sender Is MenuGenInsert, "INSERT",
                       If(sender Is MenuGenUpdate, "UPDATE", "DELETE")))
@@ -54,7 +54,7 @@ Partial Public Class SqlManager
                 Else
                     metaSql = nastrojeDb.ReferencieSql(objekt)
                 End If
-                Dim metadata = Await Task.Run(Function() pms.DataSet.Read(metaSql))
+                Dim metadata = Await Task.Run(Function() pms.Nacitat(metaSql))
                 Dim doc = NovyDokument(metaSql, objekt.Nazov & " metadáta", Nothing)
                 doc.PridatTabulku(metadata, "Metadáta", False)
                 doc.Vysledky.SelectedTabPageIndex = 1
@@ -87,7 +87,7 @@ Partial Public Class SqlManager
             Dim panel = doc
             ' Stored before loading so that paging computes the next offset from this page.
             panel.OdZaznamu = od
-            Await Pracovat(panel, Function() nastrojeDb.DataTable(objekt, limit, od), Sub(vysledok) panel.PridatTabulku(DirectCast(vysledok, DataTable), objekt.Nazov, True))
+            Await Pracovat(panel, Function() panel.Session.NacitatTabulku(objekt, od, limit, panel.Rusenie.Token), Sub(vysledok) panel.ZobrazitEdit(DirectCast(vysledok, SqlEditData)))
         Catch ex As Exception
             Info.Vystraha(ex.Message)
         End Try
