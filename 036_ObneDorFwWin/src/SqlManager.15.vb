@@ -60,7 +60,10 @@ Partial Public Class SqlManager
                         ' captures a value.
                         Dim sql = TimeoutSql()
 
-                        Await Pracovat(zalozka, Function() zalozka.Session.ExportTextu(sql), Sub(ex As Object) zalozka.Spravy.Text = DirectCast(ex, String))
+                        Await Pracovat(zalozka, Function()
+                                                          zalozka.Session.ExportCsv(zalozka.PoslednySql, filename, sql, zalozka.Rusenie.Token)
+                                                          Return "Export CSV: " & filename
+                                                      End Function, Sub(ex As Object) zalozka.Spravy.Text = DirectCast(ex, String))
 
                     ElseIf sender Is MenuXlsx Then
 
@@ -79,9 +82,9 @@ Partial Public Class SqlManager
                         Dim table As DataTable = DirectCast(grid.GridControl.DataSource, DataTable).DefaultView.ToTable()
 
                         If sender Is MenuCsv Then
-                            Await Task.Run(Sub() CsvExport.NaDisk(filename, table, ";"))
+                            Await Task.Run(Sub() SqlSubory.ExportCsv(table, filename))
                         ElseIf sender Is MenuJson Then
-                            Await Task.Run(Sub() JS.Save(Of DataTable)(filename, table))
+                            Await Task.Run(Sub() IO.File.WriteAllText(filename, Newtonsoft.Json.JsonConvert.SerializeObject(table, Newtonsoft.Json.Formatting.Indented)))
                         Else
 
                             ' A tab that edits a database object uses that object as the target.
@@ -96,7 +99,7 @@ Partial Public Class SqlManager
                             ' The script text is built here. Only the file write runs in the
                             ' background.
                             Dim text = SqlSubory.InsertSql(table, nastrojeDb, tabulka)
-                            Await Task.Run(Sub() BufferingDisk.Zapisat(filename, text))
+                            Await Task.Run(Sub() IO.File.WriteAllText(filename, text))
 
                         End If
 
@@ -144,7 +147,7 @@ Partial Public Class SqlManager
             Dim timeout = TimeoutSql()
             Dim limit = LimitRiadkov()
 
-            Await Pracovat(zalozka, Function() zalozka.Session.DataTabulka(sql, timeout, , limit), Sub(ex As Object) zalozka.ZobrazTabulku(DirectCast(ex, DataTable)))
+            Await Pracovat(zalozka, Function() zalozka.Session.Vykonat(sql, timeout, limit, zalozka.Rusenie.Token), Sub(ex As Object) zalozka.ZobrazitVysledok(DirectCast(ex, SqlVysledok)))
 
         Catch ex As Exception
             Info.Vystraha(ex.Message)
