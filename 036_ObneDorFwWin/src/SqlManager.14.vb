@@ -124,10 +124,10 @@ Partial Public Class SqlManager
         If tabulky.Length = 0 Then edit.ObnovitDoplnanie() : Exit Sub
         ' Jeden DB stĺpcový dotaz na všetky tabuľky naraz
         metadataBezia = True
-        Dim pms As MetaSession = Nothing
+        Dim pms As SqlPracovnaSession = Nothing
         Try
             pms = SessionPreAktualnuDatabazu()
-            Dim mapa = Await Task.Run(Function() pms.DataSet.ReadColumnsForTables(tabulky))
+            Dim mapa = Await Task.Run(Function() tabulky.ToDictionary(Function(t) t.Nazov, Function(t) nastrojeDb.Stlpce(pms, t).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Nazov"))).ToList()))
             ' The editor can close during the await. Its lists are then left alone, and Finally
             ' still releases the session and the flag.
             If edit.IsDisposed Then Exit Sub
