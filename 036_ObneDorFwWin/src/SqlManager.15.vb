@@ -204,7 +204,7 @@ Partial Public Class SqlManager
 
         Try
 
-            Await Pracovat(zalozka, Function() SqlSchema.Snimka(session, True), Sub(ex As Object) SchemaKlik(DirectCast(ex, SqlDbSchema), filename, zalozka))
+            Await Pracovat(zalozka, Function() VytvoritSnimku(session, zalozka), Sub(ex As Object) SchemaKlik(DirectCast(ex, SqlSchemaSnimka), filename, zalozka, sender Is MenuSnapshot))
 
         Finally
             session.Dispose()
@@ -246,9 +246,9 @@ Partial Public Class SqlManager
 
                 Try
 
-                    Dim schema As SqlDbSchema = Nothing
+                    Dim schema As List(Of SqlDbObjekt) = Nothing
 
-                    Await Pracovat(zalozka, Function() SqlSchema.Snimka(session, True), Sub(ex As Object) schema = DirectCast(ex, SqlDbSchema))
+                    Await Pracovat(zalozka, Function() nastrojeDb.NacitatExportObjekty(session), Sub(ex As Object) schema = DirectCast(ex, List(Of SqlDbObjekt)))
 
                     ' Stays Nothing unless the snapshot callback ran.
                     If schema Is Nothing Then Exit Sub
@@ -263,7 +263,10 @@ Partial Public Class SqlManager
 
                         Try
 
-                            Await Pracovat(zalozka, Function() SqlDump.Zalohovat(session, schema, cesta, nastavenia, prenos), Sub(ex As Object) zalozka.Spravy.Text &= vbCrLf & "Záloha dokončená: " & cesta)
+                            Await Pracovat(zalozka, Function()
+                                                              session.ExportMySql(cesta, zalozka.Rusenie.Token, nastavenia, prenos)
+                                                              Return cesta
+                                                          End Function, Sub(ex As Object) zalozka.Spravy.Text &= vbCrLf & "Záloha dokončená: " & cesta)
 
                         Finally
                             ' Hides the progress bar even when the dump fails.
