@@ -192,11 +192,10 @@ Partial Public Class SqlManager
 		Priebeh.Value = 0
 		Return New Progress(Of SqlPrenosPriebeh)(
 			Sub(p)
-				' When the total is unknown (0 or less), the bar shows 0 of 100. Otherwise the
-				' value is clamped to the total, so 120 of 100 shows 100.
-				Priebeh.Maximum = If(p.Celkovo <= 0, 100, p.Celkovo)
-				Priebeh.Value = If(p.Celkovo <= 0, 0, Math.Min(p.Spracovane, p.Celkovo))
-				PopisStavu.Text = doc.Objekt.Nazov & " | " & p.Tabulka.Nazov & ": " & p.Spracovane.ToString("N0") & If(p.Celkovo <= 0, "", " / " & p.Celkovo.ToString("N0")) & " | " & p.OdSekund.ToString("N1") & " s"
+				' The bar shows the percent the transfer reports (clamped to 0..100) and the status its text.
+				Priebeh.Maximum = 100
+				Priebeh.Value = Math.Max(0, Math.Min(100, p.Percent))
+				PopisStavu.Text = p.Text
 			End Sub)
 	End Function
 

@@ -151,7 +151,7 @@ Partial Public Class SqlManager
 
     End Class
 
-    Partial Public Class SqlPrenosPriebeh
+    Public Class SqlPrenosPriebeh
         Public Property Percent As Integer
         Public Property Text As String
     End Class

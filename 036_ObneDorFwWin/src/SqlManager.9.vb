@@ -257,7 +257,7 @@ Partial Public Class SqlManager
                     Using stream As New IO.FileStream(cesta, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
                         ' With detection on, a byte-order mark overrides the given encoding. UTF-8
                         ' is used when none is given.
-                        Using reader As New IO.StreamReader(stream, If(kodovanie, Text.Encoding.UTF8), True, 65536)
+                        Using reader As New IO.StreamReader(stream, If(kodovanie, System.Text.Encoding.UTF8), True, 65536)
                             For Each davka In SqlImportReader.Citat(reader, Engine, token, 16777216)
                                 aktualnyRiadok = davka.Riadok
                                 token.ThrowIfCancellationRequested()

@@ -20,6 +20,19 @@ Partial Public Class SqlManager
             Return Identifikator(o.Schema) & "." & Identifikator(o.Nazov)
         End Function
 
+        ''' <summary>
+        ''' A statement of an imported script moved to the working database: USE remembers the
+        ''' database the script names and CREATE DATABASE is left out (both give ""); names
+        ''' qualified with the remembered database are qualified with the working one.
+        ''' </summary>
+        Public Function PresmerovatImport(text As String, pracovnaDatabaza As String, ByRef odkazovanaDatabaza As String) As String
+            Dim m = System.Text.RegularExpressions.Regex.Match(text, "^\s*USE\s+[`""\[]?([^`""\];\s]+)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+            If m.Success Then odkazovanaDatabaza = m.Groups(1).Value : Return ""
+            If System.Text.RegularExpressions.Regex.IsMatch(text, "^\s*CREATE\s+(DATABASE|SCHEMA)\b", System.Text.RegularExpressions.RegexOptions.IgnoreCase) Then Return ""
+            If String.IsNullOrEmpty(odkazovanaDatabaza) OrElse String.IsNullOrEmpty(pracovnaDatabaza) Then Return text
+            Return text.Replace(Identifikator(odkazovanaDatabaza) & ".", Identifikator(pracovnaDatabaza) & ".")
+        End Function
+
         ''' <summary>The text as an SQL string literal ('' for a quote); Nothing gives NULL.</summary>
         Public Shared Function Literal(text As String) As String
             If text Is Nothing Then Return "NULL"
@@ -27,11 +40,4 @@ Partial Public Class SqlManager
         End Function
     End Class
 
-    ''' <summary>Progress of a copy or import: the table, rows done of the total, seconds since the start.</summary>
-    Partial Public Class SqlPrenosPriebeh
-        Public Property Tabulka As SqlDbObjekt
-        Public Property Spracovane As Integer
-        Public Property Celkovo As Integer
-        Public Property OdSekund As Double
-    End Class
 End Class
