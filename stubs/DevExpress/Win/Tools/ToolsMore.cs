@@ -33,6 +33,20 @@ namespace DevExpress.XtraGrid.Columns
         public Views.Base.ShowButtonModeEnum ShowButtonMode { get; set; }
     }
 }
+namespace DevExpress.XtraGrid.Views.Grid
+{
+    /// <summary>What a copy to the clipboard includes; the stand-in keeps what is set.</summary>
+    public partial class GridOptionsClipboard { public Utils.DefaultBoolean CopyColumnHeaders { get; set; } }
+}
+namespace DevExpress.XtraGrid.Views.Base
+{
+    public partial class ColumnView
+    {
+        public Grid.GridOptionsClipboard OptionsClipboard { get; } = new Grid.GridOptionsClipboard();
+        /// <summary>The value of the focused cell (focused row, focused column).</summary>
+        public object GetFocusedValue() => GetRowCellValue(FocusedRowHandle, FocusedColumn);
+    }
+}
 namespace DevExpress.XtraTreeList
 {
     public partial class TreeList
