@@ -232,7 +232,6 @@ Public Class SpolocneAppData
     Public Avecan As Boolean
     Public Mipek As Boolean
     Public FarbyLux As Boolean
-    Public Bukna As Boolean
 
     ''' <summary>
     ''' True ak sa pripojujem na databázu Dalteren.
