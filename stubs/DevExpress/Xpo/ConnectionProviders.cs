@@ -27,6 +27,7 @@ namespace DevExpress.Xpo.DB
             fromString["MySql"] = MySqlConnectionProvider.CreateProviderFromString;
             fromString["Postgres"] = PostgreSqlConnectionProvider.CreateProviderFromString;
             fromString["MSSqlServer"] = MSSqlConnectionProvider.CreateProviderFromString;
+            fromString["MSAccess"] = AccessConnectionProvider.CreateProviderFromString;
         }
         public static void RegisterDataStoreProvider(string providerKey, DataStoreCreationFromStringDelegate createFromStringDelegate) { lock (fromString) fromString[providerKey] = createFromStringDelegate; }
         public static void RegisterDataStoreProvider(string connectionTypeShortName, DataStoreCreationFromConnectionDelegate createFromConnectionDelegate) { lock (fromConnection) fromConnection[connectionTypeShortName] = createFromConnectionDelegate; }
@@ -898,19 +899,19 @@ namespace DevExpress.Xpo.DB
         public static string GetConnectionString(string database) => XpoProviderTypeParameterName + "=" + XpoProviderTypeString + ";Data Source=" + database;
         public static string GetConnectionString(string database, string password) => GetConnectionString(database) + ";Password=" + password;
     }
-    /// <summary>XPO's XML/in-memory store: not carried by the stand-in; use says so.</summary>
+    /// <summary>XPO's in-memory store: a private in-memory SQLite database that lives as long as the store.</summary>
     public partial class InMemoryDataStore : DataStoreBase
     {
         public const string XpoProviderTypeString = "InMemoryDataStore";
         readonly AutoCreateOption option;
+        readonly SQLiteConnectionProvider pamat;
         public InMemoryDataStore() : this(AutoCreateOption.DatabaseAndSchema) { }
-        public InMemoryDataStore(AutoCreateOption autoCreateOption) { option = autoCreateOption; }
+        public InMemoryDataStore(AutoCreateOption autoCreateOption) { option = autoCreateOption; pamat = new SQLiteConnectionProvider(SQLiteConnectionProvider.CreateConnection(SQLiteConnectionProvider.GetConnectionString(":memory:")), autoCreateOption); }
         public static string GetConnectionString(string path) => XpoProviderTypeParameterName + "=" + XpoProviderTypeString + ";data source=" + path;
         public static string GetConnectionString(string path, bool readOnly) => GetConnectionString(path) + ";read only=" + readOnly;
         public override AutoCreateOption AutoCreateOption => option;
-        NotSupportedException NotHere() => new NotSupportedException("The XML/in-memory XPO store is not available in this build; use SQLite.");
-        public override UpdateSchemaResult UpdateSchema(bool dontCreateIfFirstTableNotExist, params DBTable[] tables) => throw NotHere();
-        public override SelectedData SelectData(params SelectStatement[] selects) => throw NotHere();
-        public override ModificationResult ModifyData(params ModificationStatement[] dmlStatements) => throw NotHere();
+        public override UpdateSchemaResult UpdateSchema(bool dontCreateIfFirstTableNotExist, params DBTable[] tables) => pamat.UpdateSchema(dontCreateIfFirstTableNotExist, tables);
+        public override SelectedData SelectData(params SelectStatement[] selects) => pamat.SelectData(selects);
+        public override ModificationResult ModifyData(params ModificationStatement[] dmlStatements) => pamat.ModifyData(dmlStatements);
     }
 }
