@@ -13,11 +13,15 @@ Public NotInheritable Class ShellProstredie
     Public ReadOnly Monitor As New EswMonitorStandIn.MonitorServer()
     Public ReadOnly AppData As AplikaciaData
     Public ReadOnly AppWin As AplikaciaWin
+    Private ReadOnly povodnyAdresar As String
     ''' <summary>The texts of the message boxes the start showed.</summary>
     Public ReadOnly Hlasky As New List(Of String)
 
     Public Sub New(Optional autoLogin As Boolean = True)
         Directory.CreateDirectory(Adresar)
+        ' The list of environments is looked for in the working folder as well (a first start has none there).
+        povodnyAdresar = Directory.GetCurrentDirectory()
+        Directory.SetCurrentDirectory(Adresar)
         AppData = New AplikaciaData(eAplikaciaTyp.Data, New SpolocneAppData())
         AppData.AplikaciaCfg.CestaDatoveProstredia = Adresar
         AppData.AplikaciaCfg.AutoLogin = autoLogin
@@ -69,6 +73,7 @@ Public NotInheritable Class ShellProstredie
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.SetCurrentDirectory(povodnyAdresar)
         Monitor.Dispose()
         Try
             AppData.Dispose()
