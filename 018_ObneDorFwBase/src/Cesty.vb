@@ -26,7 +26,7 @@ End Enum
 ''' (pod dočasným priečinkom systému); vracajú sa s oddeľovačom na konci a pri prvom
 ''' použití sa vytvoria.
 ''' </summary>
-Public Class Cesty
+Partial Public Class Cesty
 
     ''' <summary> Druhy predvolených priečinkov (podpriečinky pod Default). </summary>
     Public Enum eTypDefault
@@ -44,6 +44,8 @@ Public Class Cesty
         Wcf
         Reporty
         Other
+        Pivot
+        ZoznamNastaveniBIPivot
     End Enum
 
     Private Shared _exe As String
