@@ -75,4 +75,30 @@ Public Enum eAplikaciaTyp
     PersonalKompetencnyModel = 2015
     Nakup = 2016
     GC = 2017
+    ' Names the main window and the shell of 036 use for the modules above.
+    NEDEF = None
+    Null = None
+    Nedefinovane = Nedefinovana
+    Neurcene = Nedefinovana
+    PAMAG = Pam
+    PROF = Pro
+    VYROB_PU = Pu
+    JUZ = Ju
+    TOVAR_VTZ = Vtz
+    TOVAR_UTZ = Utz
+    TOVO = Shop
+    REM_DMA = Du
+    ' Further modules and tools the shell of 036 names (values above the existing ones, unique).
+    eApPROSTRED = 2018
+    eApCMS = 2019
+    eApAktifiko = 2020
+    eApNemocnica = 2021
+    Konzola = 2022
+    Kancelaria = 2023
+    Projekt = 2024
+    VzdialenyTermin = 2025
+    EstorneNastroje = 2026
+    Menu = 2027
+    ScanProduct35 = 2028
+    KonverziaRocnychDat = 2029
 End Enum

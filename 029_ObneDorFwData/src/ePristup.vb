@@ -19,4 +19,18 @@ Public Enum ePristup
     ZobrazitEditovat = Povolené
     Zakazany = Zakázané
     ZakazanyVstup = Zakázané
+    Zakazat = Zakázané
+    Zakázaný = Zakázané
+    Ziadny = Zakázané
+    NePovoleny = Zakázané
+    OdobratyPristup = Zakázané
+    Odopierame = Zakázané
+    Dovoleny = Povolené
+    Zapis = Povolené
+    PovolenyZapis = Povolené
+    MozeVsetko = Povolené
+    Plny = Povolené
+    ' "Auto" and "not defined" defer to the group, as Skupina does.
+    Auto = Skupina
+    nedefinovany = Skupina
 End Enum
