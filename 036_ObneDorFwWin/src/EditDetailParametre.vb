@@ -19,6 +19,10 @@ Public Class EditDetailParametre
     Public TypEditForm As Type
     ''' <summary>The layout the edit form loads (the grid panel's TypLayout).</summary>
     Public TypLayout As String
+    ''' <summary>A second helper object handed to the edit form (the object the window was opened for).</summary>
+    Public PomocnyPObject As Object
+    ''' <summary>The data source the edit form's lists are filled from, when the caller gives one.</summary>
+    Public DataSource As Object
     ''' <summary>The year the edited record belongs to.</summary>
     Public Rok As String
     Public FormParam As FormParam

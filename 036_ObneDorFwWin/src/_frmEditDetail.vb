@@ -20,6 +20,18 @@ Public Class _frmEditDetail
     Public Property Nepokracuj As Boolean
     ''' <summary>Set by a PredEditFormShow handler when the user may not even view the record: the form is not shown.</summary>
     Public Property ZakazPrezeranie As Boolean
+    ''' <summary>The form's tool-tip controller (validation hints are shown through it).</summary>
+    Public Property ToolTip As DevExpress.Utils.ToolTipController = DevExpress.Utils.ToolTipController.DefaultController
+
+    ''' <summary>Hooks a form overrides to prepare the data of a Snap report or a dashboard opened from it (as the grid panel does).</summary>
+    Public Overridable Sub PripravSnap(ByRef reportName As String)
+    End Sub
+
+    Public Overridable Sub PripravSnap(ByRef reportName As String, ByRef reportTitle As String)
+    End Sub
+
+    Public Overridable Sub PripravDash(ByRef reportName As String)
+    End Sub
     ''' <summary>The number of the copy this form makes when several copies are made in a row.</summary>
     Public Property CisloKopie As Integer
     ''' <summary>Edit forms opened from this form's child grids.</summary>

@@ -597,4 +597,31 @@ Public Module SpolFun
     End Sub
 #End Region
 
+#Region "Signing"
+    ''' <summary>
+    ''' Signs the exported PDF with the certificate of the data environment's settings (AdresarPreCertifikat: a
+    ''' .pfx/.p12 file, or a folder holding one; HesloCertifikat its password): the signature (PKCS#7, detached)
+    ''' is written beside the file as file.p7s. Without a certificate nothing is signed.
+    ''' </summary>
+    Public Sub PodpisPdfCertifikatom(ByVal lCestaSuboru As String, ByVal lAplikaciaData As AplikaciaData)
+        If String.IsNullOrEmpty(lCestaSuboru) OrElse Not IO.File.Exists(lCestaSuboru) OrElse lAplikaciaData Is Nothing Then Return
+        Dim nast = lAplikaciaData.NastaveniaFw?.Global
+        If nast Is Nothing OrElse String.IsNullOrEmpty(nast.AdresarPreCertifikat) Then Return
+        Dim subor As String = nast.AdresarPreCertifikat
+        If IO.Directory.Exists(subor) Then
+            subor = IO.Directory.GetFiles(subor).FirstOrDefault(Function(f) f.EndsWith(".pfx", StringComparison.OrdinalIgnoreCase) OrElse f.EndsWith(".p12", StringComparison.OrdinalIgnoreCase))
+        End If
+        If String.IsNullOrEmpty(subor) OrElse Not IO.File.Exists(subor) Then Return
+        Try
+            Dim cert As New Security.Cryptography.X509Certificates.X509Certificate2(subor, nast.HesloCertifikat)
+            Dim obsah As New Security.Cryptography.Pkcs.ContentInfo(IO.File.ReadAllBytes(lCestaSuboru))
+            Dim cms As New Security.Cryptography.Pkcs.SignedCms(obsah, True)
+            cms.ComputeSignature(New Security.Cryptography.Pkcs.CmsSigner(cert))
+            IO.File.WriteAllBytes(lCestaSuboru & ".p7s", cms.Encode())
+        Catch ex As Security.Cryptography.CryptographicException
+            Info.Vystraha("PDF sa nepodarilo podpísať certifikátom.", ex.Message)
+        End Try
+    End Sub
+#End Region
+
 End Module
