@@ -485,14 +485,3 @@ namespace DevExpress.XtraLayout
         public bool IsInitialized => Created;
     }
 }
-namespace DevExpress.XtraGrid.Views.Base
-{
-    /// <summary>What copying rows to the clipboard includes.</summary>
-    public partial class ColumnViewOptionsClipboard { public DefaultBoolean CopyColumnHeaders { get; set; } public DefaultBoolean AllowFormattedMode { get; set; } public DefaultBoolean AllowExcelFormat { get; set; } public DefaultBoolean AllowCsvFormat { get; set; } }
-    public partial class ColumnView
-    {
-        public ColumnViewOptionsClipboard OptionsClipboard { get; } = new ColumnViewOptionsClipboard();
-        /// <summary>The value of the focused cell.</summary>
-        public object GetFocusedValue() => FocusedColumn == null ? null : GetFocusedRowCellValue(FocusedColumn.FieldName);
-    }
-}
