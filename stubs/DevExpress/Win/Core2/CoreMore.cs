@@ -485,3 +485,16 @@ namespace DevExpress.XtraLayout
         public bool IsInitialized => Created;
     }
 }
+namespace DevExpress.XtraEditors
+{
+    public partial class FilterEditorControl
+    {
+        // Colours of the parts of a condition and the border (kept as set).
+        public Color AppearanceEmptyValueColor { get; set; }
+        public Color AppearanceFieldNameColor { get; set; }
+        public Color AppearanceGroupOperatorColor { get; set; }
+        public Color AppearanceOperatorColor { get; set; }
+        public Color AppearanceValueColor { get; set; }
+        public Controls.BorderStyles BorderStyle { get; set; }
+    }
+}
