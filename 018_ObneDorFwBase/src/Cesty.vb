@@ -19,6 +19,8 @@ Public Enum EnumDefDir
     Local = LokalnyAdresar
     ' The name Info.VyberDirDef starts from before the user picks (the default).
     Pl = Predvoleny
+    ' The shared place where the report templates lie.
+    ReportTemplate = Predvoleny
 End Enum
 
 ''' <summary>
@@ -43,9 +45,13 @@ Partial Public Class Cesty
         DefSaund
         Wcf
         Reporty
+        ' The name the report panel's layout manager uses for the report layouts' folder.
+        Report = Reporty
         Other
         Pivot
         ZoznamNastaveniBIPivot
+        ' The inventory-count report's own layouts' folder.
+        ZostavaSpisanie
     End Enum
 
     Private Shared _exe As String

@@ -256,6 +256,36 @@ Public Class XPCollectionSun
         End Set
     End Property
 
+    ''' <summary>The name report designers set iSecurityOn under, the other way round: False switches security off.</summary>
+    Public Property SecurityOn As Boolean
+        Get
+            Return Not iSecurityOn
+        End Get
+        Set(value As Boolean)
+            iSecurityOn = Not value
+        End Set
+    End Property
+
+    ''' <summary>The name report designers set iFixCriteria under.</summary>
+    Public Property FixCriteria As DevExpress.Data.Filtering.CriteriaOperator
+        Get
+            Return iFixCriteria
+        End Get
+        Set(value As DevExpress.Data.Filtering.CriteriaOperator)
+            iFixCriteria = value
+        End Set
+    End Property
+
+    ''' <summary>The name report designers set iOldFilter under.</summary>
+    Public Property OldFilter As DevExpress.Data.Filtering.CriteriaOperator
+        Get
+            Return iOldFilter
+        End Get
+        Set(value As DevExpress.Data.Filtering.CriteriaOperator)
+            iOldFilter = value
+        End Set
+    End Property
+
     Dim _FixCriteria As DevExpress.Data.Filtering.CriteriaOperator
     Property iFixCriteria As DevExpress.Data.Filtering.CriteriaOperator Implements IXpoCollectionSun.iFixCriteria
         Get

@@ -96,4 +96,7 @@ Public Enum eUdalostZaznamuTyp
     <System.ComponentModel.Description("Vyskladňovací list")>
     <DescriptionEN("Picking list")>
     VyskladnovaciList = 121
+    <System.ComponentModel.Description("Generovanie karty prípadu")>
+    <DescriptionEN("Case card generation")>
+    GenerovanieKartyPripadu = 122
 End Enum

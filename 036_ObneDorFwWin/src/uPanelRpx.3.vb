@@ -15,7 +15,7 @@ Partial Public Class uPanelRpx
 
     ''' <summary>
     ''' Returns True when printing may go ahead. It asks the user only when a dispatch-list
-    ''' document in the report already has a recorded Zapis event of the dispatch-list type.
+    ''' document in the report already has a recorded print (Tlac) event of the dispatch-list type.
     ''' Without a report, its groups or application data, nothing is checked and True is
     ''' returned.
     ''' </summary>
@@ -23,7 +23,7 @@ Partial Public Class uPanelRpx
         If IsNothing(ReportSun) = False AndAlso IsNothing(ReportSun.Groups) = False AndAlso Not IsNothing(oAplikaciaData) Then
             ' Groups without Objekt are skipped, and groups are reduced to one per Objekt.Oid,
             ' so each document is queried once even when it spans several groups.
-            Dim Dokladyvyskl = ReportSun.Groups.Where(Function(x) Not IsNothing(x.Objekt) AndAlso x.TypDokladu = eUdalostZaznamuTyp.Obchodný_doklad_vydaj_list).
+            Dim Dokladyvyskl = ReportSun.Groups.Where(Function(x) Not IsNothing(x.Objekt) AndAlso x.TypDokladu = eUdalostZaznamuTyp.VyskladnovaciList).
                             GroupBy(Function(x) x.Objekt.Oid).
                             Select(Function(x) x.First()).
                             ToList()
@@ -36,7 +36,7 @@ Partial Public Class uPanelRpx
             Using lUoW = New UnitOfWorkSun(oAplikaciaData)
                 For Each groupRep In Dokladyvyskl
                     Dim aDokOid = groupRep.Objekt.Oid
-                    If (New XPQuery(Of tUdalostZaznam)(lUoW).Any(Function(udalost) udalost.DokladOid = aDokOid AndAlso udalost.Udalost = eUdalostZaznamu.Zapis AndAlso udalost.Typ = eUdalostZaznamuTyp.Obchodný_doklad_vydaj_list)) Then
+                    If (New XPQuery(Of tUdalostZaznam)(lUoW).Any(Function(udalost) udalost.DokladOid = aDokOid AndAlso udalost.Udalost = eUdalostZaznamu.Tlac AndAlso udalost.Typ = eUdalostZaznamuTyp.VyskladnovaciList)) Then
                         PomListDokladov.Add(groupRep)
                     End If
                 Next

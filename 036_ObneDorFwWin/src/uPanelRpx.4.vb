@@ -65,7 +65,7 @@ Partial Public Class uPanelRpx
             ' every group is unapproved, nothing is exported and the "cancelled" warning follows.
             If oAplikaciaData.SpolocneAppData.Welbenex Then
                 'V Welbenex nie je možné poslať neschválenú faktúru na email
-                If ZoznamVybran IsNot Nothing AndAlso ZoznamVybran.Count > 0 AndAlso ZoznamVybran(0).TypDokladu = eUdalostZaznamuTyp.Faktury AndAlso lTypExportuRpt.SendEmail Then
+                If ZoznamVybran IsNot Nothing AndAlso ZoznamVybran.Count > 0 AndAlso ZoznamVybran(0).TypDokladu = eUdalostZaznamuTyp.Faktura AndAlso lTypExportuRpt.SendEmail Then
                     ZoznamVybran = lrpt.Groups.Cast(Of GroupsReports)().Select(Function(g) g).Where(Function(g) g.Schvaleny).Distinct.ToList
                     Dim Zoznamneschval = lrpt.Groups.Cast(Of GroupsReports)().Where(Function(g) Not g.Schvaleny).Select(Function(g) g.CisloDokladu).Distinct.ToList
                     Dim strCisla As String = ""
@@ -223,7 +223,7 @@ Partial Public Class uPanelRpx
                         ' vytvorenie udalosti pre odoslanie
                         For Each objekt As XPObjectObneDor In listOfObjekty
                             If objekt IsNot Nothing Then
-                                objekt.VyrobUdalost(eUdalostZaznamu.Odoslanie, Mail.oGroupsReports.TypDokladu, AtrUdalostZaznamu)
+                                objekt.VyrobUdalost(eUdalostZaznamu.Email, Mail.oGroupsReports.TypDokladu, AtrUdalostZaznamu)
                             End If
                             ' This sits inside the per-object loop, so a log line is written for
                             ' each distinct object. The print branch below logs once per mail.
@@ -293,8 +293,8 @@ Partial Public Class uPanelRpx
                 If RsID = 0 Then
                     ZatvorInfoWind()
                 Else
-                    oInfoList.PridajRiadok(My.Resources.Počet_neposlaných & RsID.ToString, "", EnumObrazok.šedá)
-                    oInfoList.ZobrazFilter(EnumObrazok.šedá)
+                    oInfoList.PridajRiadok(My.Resources.Počet_neposlaných & RsID.ToString, "", EnumObrazok.Prazdny)
+                    oInfoList.ZobrazFilter(EnumObrazok.Prazdny)
                     oInfoList.ShowDialogWindow()
                 End If
             End If

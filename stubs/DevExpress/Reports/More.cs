@@ -1,5 +1,5 @@
 // Stands in for the printing members of other suite classes that the report code calls: a grid view's
-// print document, a look-and-feel's parent and the PDF viewer's menu manager.
+// print document, an XPCollection filled from another list, a look-and-feel's parent and the PDF viewer's menu manager.
 namespace DevExpress.XtraGrid.Views.Base
 {
     public partial class ColumnViewOptionsPrint { public bool AutoResetPrintDocument { get; set; } = true; }
@@ -26,5 +26,13 @@ namespace DevExpress.Data.Filtering.Exceptions
     public partial class CriteriaParserException : System.Exception
     {
         public CriteriaParserException(string message) : base(message) { }
+    }
+}
+namespace DevExpress.Xpo
+{
+    public partial class XPCollection
+    {
+        /// <summary>Adds each object of the collection (as the print of deleted records fills its list).</summary>
+        public void AddRange(System.Collections.ICollection objects) { foreach (var o in objects) BaseAdd(o); }
     }
 }
