@@ -40,6 +40,29 @@ Public Class MapyPivotTesty
         End Using
     End Sub
 
+    ''' <summary>The Azure map panel: addresses looked up one by one become the stops of a route, whose length it shows.</summary>
+    <Fact>
+    Public Sub MapaAzure_LokalityATrasa()
+        Using sluzba As New MapServices.MapServiceHost()
+            sluzba.Places.Add(New MapServices.Place With {.Name = "Žilina, Slovensko", .Lat = 49.2231, .Lon = 18.7394, .City = "Žilina"})
+            sluzba.Places.Add(New MapServices.Place With {.Name = "Poprad, Slovensko", .Lat = 49.0614, .Lon = 20.2980, .City = "Poprad"})
+            DevExpress.XtraMap.MapServiceSettings.BaseAddress = sluzba.Address
+            Using okno As New Form With {.Width = 900, .Height = 600}
+                Dim panel As New uPanelMapaAzure With {.Dock = DockStyle.Fill}
+                okno.Controls.Add(panel)
+                okno.Show()
+                panel.InitAsForm()
+                Dim zilina = panel.VratLokalitu("Žilina")
+                Dim poprad = panel.VratLokalitu("Poprad")
+                Assert.Equal(20.298, poprad.Location.Longitude, 3)
+                panel.PushPinNakreslit(zilina, True)
+                panel.PushPinNakreslit(poprad, True)
+                Assert.Equal(MapServices.MapServiceHost.Distance(49.2231, 18.7394, 49.0614, 20.298) / 1000, panel.TrasaVzdialenost, 3)
+                Assert.Contains(sluzba.Requests, Function(r) r.StartsWith("/route/v1/driving/"))
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A BI overview's table in the pivot form: region in rows, year in columns, amount as data gives
     ''' the sums per region and year, the grand total and the chart of them; the layout saved and read into a new form
