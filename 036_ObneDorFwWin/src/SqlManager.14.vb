@@ -34,11 +34,11 @@ Partial Public Class SqlManager
 
         Try
             If sender Is MenuDefinicia Then
-                Dim definicia = Await Task.Run(Function() nastrojeDb.DefinicaSql(pms, objekt))
+                Dim definicia = Await Task.Run(Function() nastrojeDb.Definicia(pms, objekt))
                 NovyDokument(definicia, objekt.Nazov & " definícia", Nothing)
 
             ElseIf {MenuSelect, MenuGenInsert, MenuGenUpdate, MenuGenDelete}.Contains(TryCast(sender, ToolStripMenuItem)) Then
-                Dim stlpce = Await Task.Run(Function() nastrojeDb.StlpceTabulky(pms, objekt))
+                Dim stlpce = Await Task.Run(Function() nastrojeDb.Stlpce(pms, objekt))
                 Dim postfix = If(sender Is MenuSelect, "SELECT",
                       If(sender Is MenuGenInsert, "INSERT",
                       If(sender Is MenuGenUpdate, "UPDATE", "DELETE")))
@@ -54,7 +54,7 @@ Partial Public Class SqlManager
                 Else
                     metaSql = nastrojeDb.ReferencieSql(objekt)
                 End If
-                Dim metadata = Await Task.Run(Function() pms.DataSet.Read(metaSql))
+                Dim metadata = Await Task.Run(Function() pms.Nacitat(metaSql))
                 Dim doc = NovyDokument(metaSql, objekt.Nazov & " metadáta", Nothing)
                 doc.PridatTabulku(metadata, "Metadáta", False)
                 doc.Vysledky.SelectedTabPageIndex = 1
@@ -87,7 +87,7 @@ Partial Public Class SqlManager
             Dim panel = doc
             ' Stored before loading so that paging computes the next offset from this page.
             panel.OdZaznamu = od
-            Await Pracovat(panel, Function() nastrojeDb.DataTable(objekt, limit, od), Sub(vysledok) panel.PridatTabulku(DirectCast(vysledok, DataTable), objekt.Nazov, True))
+            Await Pracovat(panel, Function() panel.Session.NacitatTabulku(objekt, od, limit, panel.Rusenie.Token), Sub(vysledok) panel.ZobrazitEdit(DirectCast(vysledok, SqlEditData)))
         Catch ex As Exception
             Info.Vystraha(ex.Message)
         End Try
@@ -124,10 +124,10 @@ Partial Public Class SqlManager
         If tabulky.Length = 0 Then edit.ObnovitDoplnanie() : Exit Sub
         ' Jeden DB stĺpcový dotaz na všetky tabuľky naraz
         metadataBezia = True
-        Dim pms As MetaSession = Nothing
+        Dim pms As SqlPracovnaSession = Nothing
         Try
             pms = SessionPreAktualnuDatabazu()
-            Dim mapa = Await Task.Run(Function() pms.DataSet.ReadColumnsForTables(tabulky))
+            Dim mapa = Await Task.Run(Function() tabulky.ToDictionary(Function(t) t.Nazov, Function(t) nastrojeDb.Stlpce(pms, t).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Nazov"))).ToList()))
             ' The editor can close during the await. Its lists are then left alone, and Finally
             ' still releases the session and the flag.
             If edit.IsDisposed Then Exit Sub

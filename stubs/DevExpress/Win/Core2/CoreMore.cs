@@ -332,3 +332,156 @@ namespace DevExpress.XtraEditors
         public static SettingsCompatibilityMode DefaultSettingsCompatibilityMode { get; set; }
     }
 }
+namespace DevExpress.Utils
+{
+    public partial class ContextItemImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } }
+    /// <summary>A button shown over a control (here: an entry of the control's right-click menu, named by Name).</summary>
+    public partial class ContextItem
+    {
+        public string Name { get; set; } = "";
+        public Guid Id { get; set; }
+        public ContextItemAlignment Alignment { get; set; }
+        public ContextItemVisibility Visibility { get; set; }
+        public DefaultBoolean AllowGlyphSkinning { get; set; }
+        public AppearanceObject AppearanceHover { get; } = new AppearanceObject();
+        public AppearanceObject AppearanceNormal { get; } = new AppearanceObject();
+        public ContextItemImageOptions ImageOptions { get; } = new ContextItemImageOptions();
+        public string ToolTip { get; set; }
+    }
+    public partial class ContextButton : ContextItem { public string Caption { get; set; } }
+}
+namespace DevExpress.XtraEditors
+{
+    public partial class PictureEdit
+    {
+        /// <summary>The context buttons of the editor as a right-click menu; choosing one raises ContextButtonClick.</summary>
+        protected override void OnMouseUp(MouseEventArgs e)
+        {
+            base.OnMouseUp(e);
+            if (e.Button != MouseButtons.Right || Properties.ContextButtons.Count == 0) return;
+            var menu = new ContextMenuStrip();
+            foreach (var o in Properties.ContextButtons)
+            {
+                var ci = o as Utils.ContextItem; if (ci == null || ci.Visibility == Utils.ContextItemVisibility.Hidden) continue;
+                var text = (ci as Utils.ContextButton)?.Caption; if (string.IsNullOrEmpty(text)) text = ci.ToolTip ?? ci.Name;
+                menu.Items.Add(text, ci.ImageOptions.Image, (s, a) => ContextButtonClick?.Invoke(this, new Utils.ContextItemClickEventArgs { Item = ci }));
+            }
+            menu.Show(this, e.Location);
+        }
+    }
+}
+namespace DevExpress.Data
+{
+    /// <summary>The columns a data controller offers (name and type of each field of its list).</summary>
+    public partial class DataColumnInfoCollection : List<DataColumnInfo> { }
+    public partial class DataColumnInfo { public DataColumnInfo(string name, Type type) { Name = name; Type = type; } public string Name { get; } public Type Type { get; } }
+    /// <summary>Fills a controller's columns from its list's properties.</summary>
+    public partial class DataControllerHelper
+    {
+        readonly BaseGridController owner;
+        public DataControllerHelper(BaseGridController owner) { this.owner = owner; }
+        public void PopulateColumns()
+        {
+            owner.Columns.Clear();
+            var t = owner.ListSource == null ? null : System.Windows.Forms.ListBindingHelper.GetListItemType(owner.ListSource);
+            if (t == null) return;
+            foreach (System.ComponentModel.PropertyDescriptor p in System.ComponentModel.TypeDescriptor.GetProperties(t)) owner.Columns.Add(new DataColumnInfo(p.Name, p.PropertyType));
+        }
+    }
+    public partial class BaseGridController
+    {
+        DataControllerHelper helper;
+        public object ListSource { get; set; }
+        public DataColumnInfoCollection Columns { get; } = new DataColumnInfoCollection();
+        public DataColumnInfoCollection DetailColumns { get; } = new DataColumnInfoCollection();
+        public DataControllerHelper Helper => helper ?? (helper = new DataControllerHelper(this));
+        public event EventHandler Refreshed;
+        /// <summary>The controller read its list again.</summary>
+        public void DoRefresh() => Refreshed?.Invoke(this, EventArgs.Empty);
+    }
+}
+namespace DevExpress.Data.Details
+{
+    public partial class DetailInfo { public System.Collections.IList DetailList { get; set; } }
+}
+namespace DevExpress.XtraGrid.Views.Base
+{
+    public partial class ColumnView
+    {
+        /// <summary>A detail view builds its data controller for the detail list it shows.</summary>
+        public virtual void CheckRecreateDataController(object detailList) => CheckRecreateDataController();
+    }
+}
+namespace DevExpress.XtraGrid.Views.Base.ViewInfo
+{
+    /// <summary>The filter panel's parts: its text and its customize button.</summary>
+    public partial class GridFilterPanelInfoArgs : Utils.Drawing.ObjectInfoArgs
+    {
+        public Rectangle TextBounds { get; set; }
+        public Utils.Drawing.ObjectInfoArgs CustomizeButtonInfo { get; set; } = new Utils.Drawing.ObjectInfoArgs();
+    }
+    /// <summary>Drawn state of a column view: its filter panel and the painter that draws it.</summary>
+    public partial class ColumnViewInfo : BaseViewInfo
+    {
+        public ColumnViewInfo() { }
+        public GridFilterPanelInfoArgs FilterPanel { get; set; } = new GridFilterPanelInfoArgs();
+        public Utils.Drawing.ObjectPainter FilterPanelPainter { get; set; } = new Utils.Drawing.ObjectPainter();
+    }
+}
+namespace DevExpress.Utils.Drawing
+{
+    public partial class ObjectPainter
+    {
+        public static void DrawObject(GraphicsCache cache, ObjectPainter painter, ObjectInfoArgs e) => ObjectPainterHelper.DrawObject(cache, painter, e);
+    }
+    public partial class HeaderObjectInfoArgs { public List<DrawElementInfo> InnerElements { get; } = new List<DrawElementInfo>(); }
+}
+namespace DevExpress.XtraGrid.Views.Grid
+{
+    public enum IndicatorKind { Header, Row, Footer, Group, Band, Detail, RowFooter }
+    public enum HeaderPositionKind { Left, Center, Right, Special }
+    public partial class IndicatorObjectInfoArgs { public IndicatorKind Kind { get; set; } = IndicatorKind.Row; public HeaderPositionKind HeaderPosition { get; set; } }
+    public partial class RowIndicatorCustomDrawEventArgs { public Utils.Drawing.ObjectPainter Painter { get; set; } = new Utils.Drawing.ObjectPainter(); }
+}
+namespace DevExpress.XtraEditors.Controls
+{
+    /// <summary>Texts of the editors' own menus and dialogs (the format rule ones are the grid column menu's).</summary>
+    public enum StringId { FormatRules, FormatRuleManager, FormatRuleMenuItemClearRules, FormatRuleMenuItemClearColumnRules }
+}
+namespace DevExpress.XtraEditors
+{
+    public partial class BaseButton { public bool FocusOnMouseDown { get; set; } = true; }
+    public partial class CheckEdit { public bool AutoSizeInLayoutControl { get; set; } }
+}
+namespace DevExpress.XtraGrid.Views.Base
+{
+    public partial class BaseView
+    {
+        Handler.BaseViewHandler handler;
+        /// <summary>The view's input handler (keys), as the view's registrator makes it.</summary>
+        protected Handler.BaseViewHandler Handler => handler ?? (handler = new Handler.BaseViewHandler(this));
+    }
+}
+namespace DevExpress.XtraLayout
+{
+    /// <summary>Finds the controls of a layout in their tab order.</summary>
+    public partial class LayoutFocusHelper
+    {
+        readonly LayoutControl owner;
+        public LayoutFocusHelper(LayoutControl owner) { this.owner = owner; }
+        /// <summary>The first control of the layout that can take the focus.</summary>
+        public Control GetFirstControl()
+        {
+            Control first = null;
+            foreach (Control c in owner.Controls) if (c.CanSelect || (c.Visible && c.TabStop)) if (first == null || c.TabIndex < first.TabIndex) first = c;
+            return first;
+        }
+    }
+    public partial class LayoutControl
+    {
+        LayoutFocusHelper focusHelper;
+        public LayoutFocusHelper FocusHelper => focusHelper ?? (focusHelper = new LayoutFocusHelper(this));
+        /// <summary>The layout control has been created and laid out.</summary>
+        public bool IsInitialized => Created;
+    }
+}
