@@ -12,6 +12,7 @@ Public Class PropertyFormTesty
         Using p As New ShellProstredie()
             Dim tlacidlo As New Button With {.Name = "cmdUlozit", .Text = "Uložiť"}
             Using f As New PropertyFormSun(p.AppWin, tlacidlo)
+                f.Show()
                 Dim grid = Prvok(Of DevExpress.XtraVerticalGrid.PropertyGridControl)(f, "propertyGridControl1")
                 Assert.Same(tlacidlo, grid.SelectedObject)
                 Assert.EndsWith(" - Button", f.Text)
