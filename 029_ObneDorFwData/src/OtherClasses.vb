@@ -8,6 +8,9 @@ Public Enum InGrid
     ' Names other files of the program use for these members.
     Yes = Visible
     Nikdy = Never
+    ' Names the column-settings tree uses: a new column is not shown yet (Nie) or may be shown (Any).
+    Nie = Hidden
+    Any = Visible
 End Enum
 
 Public Enum eFormatField

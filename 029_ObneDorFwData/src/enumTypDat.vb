@@ -5,4 +5,6 @@ Public Enum enumTypDat
     NoGroup = 0
     IsGroup = 1
     IsInGroup = 2
+    ' The name the column-settings tree uses for a group node.
+    Skupina = IsGroup
 End Enum
