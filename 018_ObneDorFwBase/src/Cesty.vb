@@ -19,6 +19,10 @@ Public Enum EnumDefDir
     Local = LokalnyAdresar
     ' The name Info.VyberDirDef starts from before the user picks (the default).
     Pl = Predvoleny
+    ' Names other files of the program use for these members.
+    LocAppData = Usr
+    Šablóny = Predvoleny
+    tDirZdroj = Predvoleny
 End Enum
 
 ''' <summary>
@@ -26,7 +30,7 @@ End Enum
 ''' (pod dočasným priečinkom systému); vracajú sa s oddeľovačom na konci a pri prvom
 ''' použití sa vytvoria.
 ''' </summary>
-Public Class Cesty
+Partial Public Class Cesty
 
     ''' <summary> Druhy predvolených priečinkov (podpriečinky pod Default). </summary>
     Public Enum eTypDefault
@@ -44,6 +48,8 @@ Public Class Cesty
         Wcf
         Reporty
         Other
+        Pivot
+        ZoznamNastaveniBIPivot
     End Enum
 
     Private Shared _exe As String

@@ -8,6 +8,10 @@ Public Enum InGrid
     ' Names other files of the program use for these members.
     Yes = Visible
     Nikdy = Never
+    ' Names other files of the program use for these members.
+    YesIfPersistent = 1
+    YesIfBased = 2
+    Show = Visible
     ' Names the column-settings tree uses: a new column is not shown yet (Nie) or may be shown (Any).
     Nie = Hidden
     Any = Visible
@@ -42,4 +46,7 @@ Public Enum eTypSlova
     viacSlov = Množné
     PodlaTriedy = 2
     Mnozne = Množné
+    Zakladny = Jednotné
+    ' Names other files of the program use for these members.
+    tabtext = Jednotné
 End Enum

@@ -116,7 +116,19 @@ namespace DevExpress.XtraScheduler
         IEnumerator IEnumerable.GetEnumerator() => items.GetEnumerator();
         internal Action<IList> Inserted, Deleted;
         internal Func<T, bool> Deleting;
-        public void Add(T item) { items.Add(item); Inserted?.Invoke(new List<T> { item }); }
+        /// <summary>Adds the object; with a bound list that can make records, a new record gets its mapped values.</summary>
+        public void Add(T item)
+        {
+            if (dataSource is IBindingList bl && bl.AllowNew) { var rec = bl.AddNew(); ToRecord(item, rec); (rec as IEditableObject)?.EndEdit(); }
+            items.Add(item); Inserted?.Invoke(new List<T> { item });
+        }
+        protected virtual void ToRecord(T item, object record) { }
+        protected static void Set(object rec, string member, object value)
+        {
+            if (rec == null || string.IsNullOrEmpty(member)) return;
+            var p = TypeDescriptor.GetProperties(rec).Find(member, true);
+            if (p != null && !p.IsReadOnly) p.SetValue(rec, value ?? (p.PropertyType.IsValueType ? Activator.CreateInstance(p.PropertyType) : null));
+        }
         public void AddRange(IEnumerable<T> range) { var l = range.ToList(); items.AddRange(l); Inserted?.Invoke(l); }
         public bool Remove(T item)
         {
@@ -150,6 +162,13 @@ namespace DevExpress.XtraScheduler
         public Appointment CreateAppointment(AppointmentType type) => new Appointment(type);
         public List<Appointment> GetAppointments(TimeInterval interval) => items.Where(a => new TimeInterval(a.Start, a.End).IntersectsWith(interval)).ToList();
         protected override object Source(Appointment a) => a.Source;
+        protected override void ToRecord(Appointment a, object r)
+        {
+            a.Source = r;
+            Set(r, Mappings.Start, a.Start); Set(r, Mappings.End, a.End); Set(r, Mappings.Subject, a.Subject); Set(r, Mappings.Description, a.Description);
+            Set(r, Mappings.Location, a.Location); Set(r, Mappings.AllDay, a.AllDay);
+            if (a.ResourceId != null) Set(r, Mappings.ResourceId, a.ResourceId);
+        }
         protected override Appointment FromRecord(object r) => new Appointment
         {
             Source = r,
@@ -389,6 +408,24 @@ namespace DevExpress.XtraScheduler
             menu.Items.Add(new SchedulerMenuItem { Id = SchedulerMenuItemId.GotoToday, Caption = "Go to Today" });
             var e = new PopupMenuShowingEventArgs(menu);
             PopupMenuShowing?.Invoke(this, e);
+        }
+        /// <summary>Keeps the active view, grouping, start date, the behaviour options and the day views' work time in an XML file.</summary>
+        public void SaveLayoutToXml(string xmlFile) =>
+            new System.Xml.Linq.XElement("SchedulerLayout",
+                new System.Xml.Linq.XAttribute("ActiveViewType", ActiveViewType), new System.Xml.Linq.XAttribute("GroupType", GroupType),
+                new System.Xml.Linq.XAttribute("Start", Start.ToString("o")), new System.Xml.Linq.XAttribute("UseAsyncMode", OptionsBehavior.UseAsyncMode),
+                new System.Xml.Linq.XAttribute("DayWorkStart", DayView.WorkTime.Start), new System.Xml.Linq.XAttribute("DayWorkEnd", DayView.WorkTime.End),
+                new System.Xml.Linq.XAttribute("WorkWeekWorkStart", WorkWeekView.WorkTime.Start), new System.Xml.Linq.XAttribute("WorkWeekWorkEnd", WorkWeekView.WorkTime.End)).Save(xmlFile);
+        public void RestoreLayoutFromXml(string xmlFile)
+        {
+            var e = System.Xml.Linq.XElement.Load(xmlFile);
+            string A(string n) => (string)e.Attribute(n);
+            if (A("GroupType") != null) GroupType = (SchedulerGroupType)Enum.Parse(typeof(SchedulerGroupType), A("GroupType"));
+            if (A("Start") != null) Start = DateTime.Parse(A("Start"), null, System.Globalization.DateTimeStyles.RoundtripKind);
+            if (A("UseAsyncMode") != null) OptionsBehavior.UseAsyncMode = bool.Parse(A("UseAsyncMode"));
+            if (A("DayWorkStart") != null) DayView.WorkTime = new WorkTimeInterval(TimeSpan.Parse(A("DayWorkStart")), TimeSpan.Parse(A("DayWorkEnd")));
+            if (A("WorkWeekWorkStart") != null) WorkWeekView.WorkTime = new WorkTimeInterval(TimeSpan.Parse(A("WorkWeekWorkStart")), TimeSpan.Parse(A("WorkWeekWorkEnd")));
+            if (A("ActiveViewType") != null) ActiveViewType = (SchedulerViewType)Enum.Parse(typeof(SchedulerViewType), A("ActiveViewType"));
         }
         public object GetService(Type serviceType) => services.GetService(serviceType);
         public void AddService(Type serviceType, object service) => services.AddService(serviceType, service);
