@@ -385,7 +385,7 @@ Public Class SpravcaRozlozeniPohlad
                     If oPanel.oAplikaciaData.AktualnyUzivatel IsNot Nothing Then
                         ' Users without PovolitOpravuSpolocnychPohladov cannot store a shared
                         ' predefined definition. This also blocks the multi-step menu save below.
-                        If (oPanel.oAplikaciaData.AktualnyUzivatel.Pristup(enumPristup.PovolitOpravuSpolocnychPohladov) = ePristup.NePovoleny And jeSpolocnaDefinicia = True) Then
+                        If (oPanel.oAplikaciaData.AktualnyUzivatel.Pristup("PovolitOpravuSpolocnychPohladov") = ePristup.NePovoleny And jeSpolocnaDefinicia = True) Then
                             UlozitDef = False
                             UkladatNaMnozKrokov = False
                         End If

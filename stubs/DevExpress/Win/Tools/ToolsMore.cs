@@ -53,6 +53,9 @@ namespace DevExpress.XtraTreeList
     {
         /// <summary>The visible column at the index, Nothing outside them.</summary>
         public Columns.TreeListColumn GetColumnByVisibleIndex(int index) { var v = VisibleColumns; return index >= 0 && index < v.Count ? v[index] : null; }
+        /// <summary>The layout (columns' order and widths) saved and restored whatever the options say.</summary>
+        public void SaveLayoutToXml(string path, Utils.OptionsLayoutBase options) => SaveLayoutToXml(path);
+        public void RestoreLayoutFromXml(string path, Utils.OptionsLayoutBase options) => RestoreLayoutFromXml(path);
     }
 }
 namespace DevExpress.XtraTreeList.Columns
