@@ -7,4 +7,6 @@ Public Enum enumTypDat
     IsInGroup = 2
     ' Names other files of the program use for these members.
     Ciselnik = 3
+    ' The name the column-settings tree uses for a group node.
+    Skupina = IsGroup
 End Enum
