@@ -25,6 +25,8 @@ Public Class MapyPivotTesty
                 panel.Vyhladat("Košice")
                 Assert.Single(najdene)
                 Assert.Equal(21.2611, najdene(0).Location.Longitude, 4)
+                ' The place found is shown as a pin (a stop, as route planning is on); the map starts anew for the route.
+                panel.MapaVymazatVsetko()
 
                 panel.PushPinNakreslit(New DevExpress.XtraMap.LocationInformation(New DevExpress.XtraMap.GeoPoint(48.1486, 17.1077), "city", "Bratislava", Nothing), True)
                 panel.PushPinNakreslit(najdene(0), True)
@@ -40,16 +42,16 @@ Public Class MapyPivotTesty
 
     ''' <summary>
     ''' A BI overview's table in the pivot form: region in rows, year in columns, amount as data gives
-    ''' the sums per region and year and the grand total; the layout saved and read into a new form
+    ''' the sums per region and year, the grand total and the chart of them; the layout saved and read into a new form
     ''' puts the fields back and names them from the overview's columns.
     ''' </summary>
     <Fact>
     Public Sub PivotForm_SuctyPodlaSkupinARozlozenie()
         Using p As New ShellProstredie()
-            p.AppData.NastavDefaultDataLayerSun(SQLiteConnectionProvider.GetConnectionString(Path.Combine(p.Adresar, "bi.db")), AutoCreateOption.DatabaseAndSchema)
+            p.AppData.NastavDefaultDataLayerSun(DevExpress.Xpo.DB.SQLiteConnectionProvider.GetConnectionString(Path.Combine(p.Adresar, "bi.db")), DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)
             Using uow As New UnitOfWorkSun(p.AppData)
                 Dim stlpce As New XPCollection(Of tStlpec)(uow)
-                stlpce.Add(New tStlpec(uow) With {.StlpecSQL = "Suma", .Nazov = "Suma spolu", .TypPola = "System.Decimal", .FormatPola = "n2"})
+                stlpce.Add(New tStlpec(uow) With {.StlpecSQL = "Suma", .GridCaptionSK = "Suma spolu", .TypPola = "System.Decimal", .FormatPola = "n2"})
                 Dim t As New DataTable()
                 t.Columns.Add("Region", GetType(String))
                 t.Columns.Add("Rok", GetType(Integer))
@@ -68,9 +70,12 @@ Public Class MapyPivotTesty
                     g.Fields("Rok").Area = DevExpress.XtraPivotGrid.PivotArea.ColumnArea
                     g.Fields("Suma").Area = DevExpress.XtraPivotGrid.PivotArea.DataArea
                     g.RefreshData()
-                    Assert.Equal(11D, g.GetCellValue({2023}, {"Západ"}, g.Fields("Suma")))
-                    Assert.Equal(16D, g.GetCellValue(Nothing, {"Západ"}, g.Fields("Suma")))
-                    Assert.Equal(23D, g.GetCellValue(Nothing, Nothing, g.Fields("Suma")))
+                    Assert.Equal(11D, CDec(g.GetCellValue(New Object() {2023}, New Object() {"Západ"}, g.Fields("Suma"))))
+                    Assert.Equal(16D, CDec(g.GetCellValue(Nothing, New Object() {"Západ"}, g.Fields("Suma"))))
+                    Assert.Equal(23D, CDec(g.GetCellValue(Nothing, Nothing, g.Fields("Suma"))))
+                    ' The panel's chart shows the pivot: a series per year, a point per region.
+                    Dim rok2023 = f.UPanelPivot1.ChartControl1.Series("2023")
+                    Assert.Equal(11.0, rok2023.Points.Cast(Of DevExpress.XtraCharts.SeriesPoint)().Single(Function(b) CStr(b.Argument) = "Západ").Values(0))
                     f.UPanelPivot1.SpravcaRozlozeni.SaveToXml(subor, True)
                 End Using
 
@@ -81,7 +86,7 @@ Public Class MapyPivotTesty
                     Dim g = f.UPanelPivot1.BPivotGrid
                     Assert.Equal(DevExpress.XtraPivotGrid.PivotArea.RowArea, g.Fields("Region").Area)
                     Assert.Equal("Suma spolu", g.Fields("Suma").Caption)
-                    Assert.Equal(7D, g.GetCellValue({2023}, {"Východ"}, g.Fields("Suma")))
+                    Assert.Equal(7D, CDec(g.GetCellValue(New Object() {2023}, New Object() {"Východ"}, g.Fields("Suma"))))
                 End Using
             End Using
         End Using
