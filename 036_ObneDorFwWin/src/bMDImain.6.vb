@@ -383,7 +383,7 @@ Partial Public Class bMDIMain
 
     Private Sub BarButtonItemHromadnaVlastnika_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemHromadnaVlastnika.ItemClick
         Dim lzmenavlastnika As ObneDor.Fw.Win.HromadnaZmena = Activator.CreateInstance(AplikaciaWin.SpolocneAppWin.TypHromadnejZmeny, Me.AplikaciaWin)
-        lzmenavlastnika.SpustKonverzie()
+        lzmenavlastnika.SpustKonverzie(0, False)
     End Sub
 
     Private Sub BarButtonItemLanguage_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemLanguage.ItemClick
@@ -463,7 +463,7 @@ Partial Public Class bMDIMain
 
 
     Private Sub BarButtonItemZalohaDatabazy_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemZalohaDatabazy.ItemClick
-        Dim lzal As New FormZalohovanie(AplikaciaWin)
+        Dim lzal As New FormZalohovanie(AplikaciaWin, False)
         lzal.ShowDialog()
     End Sub
 
