@@ -25,6 +25,8 @@ Public Enum EnumDefDir
     tDirZdroj = Predvoleny
     ' The shared place where the report templates lie.
     ReportTemplate = Predvoleny
+    ' The user's own place (the second choice of the default-folder dialog).
+    Ide_predplatneho = Usr
 End Enum
 
 ''' <summary>
@@ -56,6 +58,9 @@ Partial Public Class Cesty
         ZoznamNastaveniBIPivot
         ' The inventory-count report's own layouts' folder.
         ZostavaSpisanie
+        ' The dashboards' layouts folder, and the one of layouts a user makes for himself.
+        ReportyRozlozenia
+        VzdanyUzivatel
     End Enum
 
     Private Shared _exe As String

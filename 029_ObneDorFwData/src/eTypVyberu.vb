@@ -47,4 +47,7 @@ Public Enum eTypVyberu
     Vybrane_riadky_dataTAG_X = 1
     Vybrane_riadky_dataTAG_V = 2
     Všetky = 6
+    ' The two choices the invoice generation takes out of its list: the values the enum skips.
+    len_Kontrola = 3
+    len_bez_ID = 4
 End Enum

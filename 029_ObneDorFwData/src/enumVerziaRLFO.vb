@@ -11,4 +11,11 @@ Public Enum enumVerziaRLFO
     VerRLFO_2020_03_30 = 2
     VerRLFO_2018_06_26 = 1
     VerRLFO_prva = 0
+    ' Names of the registration-list writer (036 XMLHelper), newest schema first, in the order above.
+    Od2023 = VerRLFO_2022_12_14
+    Od2022_02 = VerRLFO_2021_11_16
+    Od2021_01 = VerRLFO_2021_05_18
+    Od2021 = VerRLFO_2020_12_27
+    Od2019 = VerRLFO_2020_03_30
+    Od2018 = VerRLFO_2018_06_26
 End Enum
