@@ -498,3 +498,12 @@ namespace DevExpress.XtraEditors
         public Controls.BorderStyles BorderStyle { get; set; }
     }
 }
+namespace DevExpress.XtraEditors.Registrator
+{
+    public partial class EditorClassInfo
+    {
+        /// <summary>An editor registered under a name, with its toolbox image.</summary>
+        public EditorClassInfo(string name, Type editorType, Type repositoryType, Type viewInfoType, object painter, bool designTimeVisible, Image image) : this(name, editorType, repositoryType, viewInfoType, painter, designTimeVisible) { Image = image; }
+        public Image Image { get; private set; }
+    }
+}
