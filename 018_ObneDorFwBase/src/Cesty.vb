@@ -23,6 +23,8 @@ Public Enum EnumDefDir
     LocAppData = Usr
     Šablóny = Predvoleny
     tDirZdroj = Predvoleny
+    ' The shared place where the report templates lie.
+    ReportTemplate = Predvoleny
 End Enum
 
 ''' <summary>
@@ -47,9 +49,13 @@ Partial Public Class Cesty
         DefSaund
         Wcf
         Reporty
+        ' The name the report panel's layout manager uses for the report layouts' folder.
+        Report = Reporty
         Other
         Pivot
         ZoznamNastaveniBIPivot
+        ' The inventory-count report's own layouts' folder.
+        ZostavaSpisanie
     End Enum
 
     Private Shared _exe As String

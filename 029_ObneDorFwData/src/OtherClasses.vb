@@ -12,6 +12,9 @@ Public Enum InGrid
     YesIfPersistent = 1
     YesIfBased = 2
     Show = Visible
+    ' Names the column-settings tree uses: a new column is not shown yet (Nie) or may be shown (Any).
+    Nie = Hidden
+    Any = Visible
 End Enum
 
 Public Enum eFormatField

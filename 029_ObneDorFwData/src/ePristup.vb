@@ -33,4 +33,5 @@ Public Enum ePristup
     ' "Auto" and "not defined" defer to the group, as Skupina does.
     Auto = Skupina
     nedefinovany = Skupina
+    ' Names the backup and layout managers (036) use for no access.
 End Enum
