@@ -19,8 +19,4 @@ Public Enum ePristup
     ZobrazitEditovat = Povolené
     Zakazany = Zakázané
     ZakazanyVstup = Zakázané
-    ' Names the backup and layout managers (036) use for no access.
-    Ziadny = Zakázané
-    Odopierame = Zakázané
-    NePovoleny = Zakázané
 End Enum
