@@ -54,7 +54,7 @@ Public Class FormVyberZaznamov
 
         Dim uSource As New XPServerCollectionSourceSun(Uow, Typ, Me.Criteria, False)
 
-        UPanelGridVyber.InitAsParent(uSource,, Me.AplikaciaWin)
+        UPanelGridVyber.InitAsParent(uSource, Nothing, Me.AplikaciaWin)
 
 
         Me.RezimFormu = eFormRezim.Vyber

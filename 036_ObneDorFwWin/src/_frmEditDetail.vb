@@ -36,7 +36,9 @@ Public Class _frmEditDetail
     Public Property CisloKopie As Integer
     ''' <summary>Edit forms opened from this form's child grids.</summary>
     Public ReadOnly Property ChildEditForms As New List(Of _frmEditDetail)
-    Private _editCollection As List(Of XPObjectObneDor)
+    Private _editCollection As DevExpress.Xpo.XPCollection
+    ''' <summary>Set True when the form is to end without being asked to save its changes.</summary>
+    Public Property SkonciBezZmien As Boolean
 
     Protected EDP As EditDetailParametre
     Private _editObject As XPObjectObneDor
@@ -155,9 +157,25 @@ Public Class _frmEditDetail
     End Sub
 
     Private Sub Zrus()
-        If EDP Is Nothing OrElse EDP.Commit Then _uow?.RollbackTransaction()
         DialogResult = DialogResult.Cancel
         If Not Modal Then Close()
+    End Sub
+
+    ''' <summary>Closing without a save: unless SkonciBezZmien is set, unsaved changes of the form's own unit of work
+    ''' are offered for saving (Yes saves, No drops them, Cancel keeps the form open).</summary>
+    Private Sub _frmEditDetail_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If DialogResult = DialogResult.OK OrElse _uow Is Nothing OrElse Not (EDP Is Nothing OrElse EDP.Commit) Then Return
+        If Not _readOnly AndAlso Not SkonciBezZmien AndAlso (_uow.GetObjectsToSave().Count > 0 OrElse _uow.GetObjectsToDelete().Count > 0) Then
+            Select Case XtraMessageBox.Show(My.Resources.Chcete_uložiť_zmeny, My.Resources.Otázka, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+                Case DialogResult.Yes
+                    If Uloz(SavedType.SaveAndClose) Then DialogResult = DialogResult.OK Else e.Cancel = True
+                    Return
+                Case DialogResult.Cancel
+                    e.Cancel = True
+                    Return
+            End Select
+        End If
+        _uow.RollbackTransaction()
     End Sub
 
     Private Sub BarButtonItemUloz_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemUloz.ItemClick
@@ -214,6 +232,20 @@ Public Class _frmEditDetail
         End Get
     End Property
 
+    ''' <summary>The grid panel the form was opened from.</summary>
+    Public ReadOnly Property ParentPanel As uPanelGrid
+        Get
+            Return PanelGridParent
+        End Get
+    End Property
+
+    ''' <summary>The form's bar manager (editors use it as their MenuManager).</summary>
+    Public ReadOnly Property BarManager As DevExpress.XtraBars.BarManager
+        Get
+            Return BarManagerEdit
+        End Get
+    End Property
+
     Public ReadOnly Property ParentObject As Object
         Get
             Return EDP?.ParentObject
@@ -240,12 +272,13 @@ Public Class _frmEditDetail
         RaiseEvent PoNacitaniRozlozenia()
     End Sub
 
-    ''' <summary>The edited object as a one-item list, the data source the form's editors bind to.</summary>
-    Public ReadOnly Property EditCollection As List(Of XPObjectObneDor)
+    ''' <summary>The edited object as a one-item XPO collection of its class, the data source the form's editors bind to.</summary>
+    Public ReadOnly Property EditCollection As DevExpress.Xpo.XPCollection
         Get
-            If _editCollection Is Nothing OrElse (_editCollection.Count > 0 AndAlso _editCollection(0) IsNot _editObject) Then
-                _editCollection = New List(Of XPObjectObneDor)
-                If _editObject IsNot Nothing Then _editCollection.Add(_editObject)
+            If _editObject IsNot Nothing AndAlso (_editCollection Is Nothing OrElse _editCollection.Count = 0 OrElse _editCollection(0) IsNot _editObject) Then
+                _editCollection = New DevExpress.Xpo.XPCollection(_editObject.Session, _editObject.GetType(), False)
+                _editCollection.Add(_editObject)
+                _editCollection.DisplayableProperties = String.Join(";", DevExpress.Xpo.XPBaseCollection.GetDefaultDisplayableProperties(_editObject.ClassInfo).Cast(Of String)())
             End If
             Return _editCollection
         End Get
@@ -372,5 +405,19 @@ Public Class _frmEditDetail
 
     Public Sub BindCheckedComboBox(ByVal ctrl As CheckedComboBoxEdit, ByVal vlastnost As String)
         Naviaz(ctrl, "EditValue", vlastnost)
+    End Sub
+
+    ''' <summary>A checked combo whose items are the rows of zdrojDat (text zobrazit, value hodnota); the checked values go to the object's property.</summary>
+    Public Sub BindCheckedComboBox(ByVal ctrl As CheckedComboBoxEdit, ByVal zdrojDat As Object, ByVal zobrazit As String, ByVal hodnota As String, ByVal vlastnost As String)
+        SpolFun.BindCheckedComboBox(ctrl, zdrojDat, zobrazit, hodnota)
+        Naviaz(ctrl, "EditValue", vlastnost)
+    End Sub
+
+    ''' <summary>Binds the panel's rich text to a property of the object.</summary>
+    Public Sub BindXpoRtfPanel(ByVal ctrl As RTFpanel, ByVal vlastnost As String)
+        Dim clen As String = vlastnost
+        Dim obj = If(_editObject Is Nothing, Nothing, Zdroj(clen))
+        ctrl.BindRtf(obj, clen, AplikaciaWin)
+        If _readOnly Then ctrl.rtPad.ReadOnly = True
     End Sub
 End Class

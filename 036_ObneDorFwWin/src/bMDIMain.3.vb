@@ -40,6 +40,9 @@ Partial Public Class bMDIMain
         ZoznamChyb.AppendLine()
     End Sub
 
+    ''' <summary>True when the demo notice is not to be shown (e.g. the program ends to run an update's setup).</summary>
+    Public Shared NeChcemDemoInfo As Boolean
+
     Overridable Sub DemoInfo(ByVal nieOkno As Boolean, ByVal zKliku As Boolean)
 
     End Sub

@@ -7,6 +7,8 @@ Public Class bXtraFormParam
 
     ''' <summary>Where validation hints of the dialog's editors are shown.</summary>
     Public Property ToolTip As DevExpress.Utils.ToolTipController = New DevExpress.Utils.ToolTipController()
+    ''' <summary>The dialog's validation provider: rules of its editors; ValidateEx lists the broken ones.</summary>
+    Protected dxValidationProvider1 As New bDXValidationProvider()
 
     Public Sub New()
         MyBase.New()
