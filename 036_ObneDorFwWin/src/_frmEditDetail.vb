@@ -161,11 +161,12 @@ Public Class _frmEditDetail
         If Not Modal Then Close()
     End Sub
 
-    ''' <summary>Closing without a save: unless SkonciBezZmien is set, unsaved changes of the form's own unit of work
-    ''' are offered for saving (Yes saves, No drops them, Cancel keeps the form open).</summary>
+    ''' <summary>Closing without a save: unsaved changes of the form's own unit of work are offered for saving (Yes saves,
+    ''' No drops them, Cancel keeps the form open). With SkonciBezZmien set the form ends without asking and leaves
+    ''' its changes to the form's own code.</summary>
     Private Sub _frmEditDetail_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        If DialogResult = DialogResult.OK OrElse _uow Is Nothing OrElse Not (EDP Is Nothing OrElse EDP.Commit) Then Return
-        If Not _readOnly AndAlso Not SkonciBezZmien AndAlso (_uow.GetObjectsToSave().Count > 0 OrElse _uow.GetObjectsToDelete().Count > 0) Then
+        If DialogResult = DialogResult.OK OrElse SkonciBezZmien OrElse _uow Is Nothing OrElse Not (EDP Is Nothing OrElse EDP.Commit) Then Return
+        If Not _readOnly AndAlso (_uow.GetObjectsToSave().Count > 0 OrElse _uow.GetObjectsToDelete().Count > 0) Then
             Select Case XtraMessageBox.Show(My.Resources.Chcete_uložiť_zmeny, My.Resources.Otázka, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                 Case DialogResult.Yes
                     If Uloz(SavedType.SaveAndClose) Then DialogResult = DialogResult.OK Else e.Cancel = True
