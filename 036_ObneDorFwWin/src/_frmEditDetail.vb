@@ -36,7 +36,7 @@ Public Class _frmEditDetail
     Public Property CisloKopie As Integer
     ''' <summary>Edit forms opened from this form's child grids.</summary>
     Public ReadOnly Property ChildEditForms As New List(Of _frmEditDetail)
-    Private _editCollection As DevExpress.Xpo.XPCollection
+    Private _editCollection As XPCollectionSun
     ''' <summary>Set True when the form is to end without being asked to save its changes.</summary>
     Public Property SkonciBezZmien As Boolean
 
@@ -274,10 +274,10 @@ Public Class _frmEditDetail
     End Sub
 
     ''' <summary>The edited object as a one-item XPO collection of its class, the data source the form's editors bind to.</summary>
-    Public ReadOnly Property EditCollection As DevExpress.Xpo.XPCollection
+    Public ReadOnly Property EditCollection As XPCollectionSun
         Get
             If _editObject IsNot Nothing AndAlso (_editCollection Is Nothing OrElse _editCollection.Count = 0 OrElse _editCollection(0) IsNot _editObject) Then
-                _editCollection = New DevExpress.Xpo.XPCollection(_editObject.Session, _editObject.GetType(), False)
+                _editCollection = New XPCollectionSun(_editObject.Session, _editObject.GetType(), False)
                 _editCollection.Add(_editObject)
                 _editCollection.DisplayableProperties = String.Join(";", DevExpress.Xpo.XPBaseCollection.GetDefaultDisplayableProperties(_editObject.ClassInfo).Cast(Of String)())
             End If
