@@ -35,6 +35,12 @@ Public Enum eTypOdkazu
     ZmeskanyHovor = 4
     All = 99
     AllBezZvuku = 98
+    ''' <summary>
+    ''' Notices that only sound (the info window stores no row for them): a new message plays
+    ''' Sprava.wav, ICO32x32 plays nothing.
+    ''' </summary>
+    ICO32x32 = 100
+    Sprava16x16 = 101
 End Enum
 
 Public Enum eTypSlova

@@ -134,9 +134,9 @@ Partial Public Class uPanelGrid
     Private Sub BPopupMenuGrid_Popup(sender As Object, e As EventArgs) Handles BPopupMenuGrid.Popup
         If F12 Then
             ' BeginInvoke defers the call until the popup is open. It then runs the item just
-            ' after BarButtonItemZobrazVsetko (VisibleIndex + 1). Resetting F12 limits this to one
+            ' after the menu's header BarHeaderItem5 (VisibleIndex + 1). Resetting F12 limits this to one
             ' popup.
-            BeginInvoke(New MethodInvoker(Sub() DirectCast(sender, DevExpress.XtraBars.PopupMenu).ExecuteMenuEvent(DirectCast(BarButtonItemZobrazVsetko.Links(0), BarItemLink).VisibleIndex + 1)))
+            BeginInvoke(New MethodInvoker(Sub() DirectCast(sender, DevExpress.XtraBars.PopupMenu).ExecuteMenuEvent(DirectCast(BarHeaderItem5.Links(0), BarItemLink).VisibleIndex + 1)))
             F12 = False
         End If
     End Sub

@@ -110,7 +110,7 @@ Partial Public Class uPanelGrid
         Dim pouzivanyTypPreUlozenie = ObneDor.Fw.Data.DataSpolFun.DajTypUkladanyDoDatabazy(Uow, ObjectType)
 
         Dim listZaznamovOidov As List(Of System.Guid)
-        Using Kolekcia = DajOznacene(caption:="Výber záznamov na prepočet")
+        Using Kolekcia = DajOznacene("Výber záznamov na prepočet", "OK")
             ' Only Oids are kept, because the selected collection is disposed when the Using
             ' block ends. If DajOznacene returns Nothing, the list stays Nothing and is
             ' handled below.

@@ -38,7 +38,7 @@ Partial Public Class uPanelGrid
     Private Function NeexistujeSuborDC(ColType As Type, lEnumDefDir As EnumDefDir, ByRef lSuborCesta As String, Optional ByVal BezPostfixu As Boolean = False) As Boolean
         Dim lDefaultCesta As String = ""
         Dim NeexistujeSubor As Boolean = True
-        lDefaultCesta = DirectCast(oAplikaciaData, AplikaciaBase).Cesty.DefaultDir(Cesty.eTypDefault.GridColumns, lEnumDefDir)
+        lDefaultCesta = DirectCast(oAplikaciaData, AplikaciaBase).Cesty.DefaultDir(Base.Cesty.eTypDefault.GridColumns, lEnumDefDir)
         Dim lDC_Postfix As String = ""
         If BezPostfixu = False Then
             If Not String.IsNullOrEmpty(DC_Postfix) Then

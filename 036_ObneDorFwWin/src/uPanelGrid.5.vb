@@ -481,7 +481,7 @@ Partial Public Class uPanelGrid
                     If Not ServerCollection.FixedFilterCriteria.ToString().Contains(gridparam.Criteria.ToString()) Then
                         ' The text comparison keeps repeated initialisation from ANDing the same
                         ' form condition onto the fixed filter again.
-                        ServerCollection.FixedFilterCriteria = GroupOperator.Combine(GroupOperatorType.[And], ServerCollection.FixCriteria, gridparam.Criteria)
+                        ServerCollection.FixedFilterCriteria = GroupOperator.Combine(GroupOperatorType.[And], ServerCollection.FixedFilterCriteria, gridparam.Criteria)
                     End If
                 End If
             End If

@@ -507,7 +507,7 @@ Partial Public Class uPanelGrid
 
         ' Printing from the filter row only shows a warning and then continues.
         If JeVoFiltracnomRiadku() Then
-            Me.ParentForm.Wait(1, "Pozor, ste vo filtračnom riadku !")
+            Info.Wait(Me.ParentForm, 1, "Pozor, ste vo filtračnom riadku !")
         End If
 
 

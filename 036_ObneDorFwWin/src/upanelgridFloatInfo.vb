@@ -37,7 +37,7 @@ Public Class upanelgridFloatInfo
     Public Sub PridajZaznam(ByVal ltyp As ObneDor.Fw.Data.eTypOdkazu, ByVal info As String)
         ' These two types never become grid rows, and info is ignored for them. ICO32x32 maps to
         ' no file and plays nothing.
-        If ltyp = Data.eTypOdkazu.ICO32x32 Or ltyp = Data.eTypOdkazu.Sprava16x16 Then ' zvukova notifikacia
+        If ltyp = eTypOdkazu.ICO32x32 Or ltyp = eTypOdkazu.Sprava16x16 Then ' zvukova notifikacia
             Dim soundfile As String = Nothing
             Dim cestaSuboru As String = Nothing
             Select Case ltyp
