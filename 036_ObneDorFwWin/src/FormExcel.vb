@@ -23,7 +23,7 @@ Public Class FormExcel
         Dim riadky As List(Of List(Of String))
         Try
             riadky = CitajXlsx(lSubor)
-        Catch ex As InvalidDataException
+        Catch ex As IO.InvalidDataException
             riadky = IO.File.ReadAllLines(lSubor).Select(Function(r) r.Split(ControlChars.Tab).ToList()).ToList()
         End Try
         Tabulka.Rows.Clear()

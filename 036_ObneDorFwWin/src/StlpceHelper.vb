@@ -1705,8 +1705,8 @@ Public Class StlpceHelper
             If pEditUnitOfWork Is Nothing Then pEditUnitOfWork = New Data.UnitOfWorkSun(oAplikaciaData)
 
             _xPCollectionSun1 = New Data.XPCollectionSun(Of Data.tUzivatelBase)(pEditUnitOfWork,
-    criteria:=Nothing,
-    sorting:=New SortProperty() {
+    Nothing,
+    New SortProperty() {
     New SortProperty(String.Format("{0}", tUzivatelBase.FN_JeSkupina),
         DevExpress.Xpo.DB.SortingDirection.Descending),
         New SortProperty(String.Format("{0}", tUzivatelBase.FN_LoginMeno),
