@@ -6,14 +6,15 @@ Partial Public Module Subory
     ''' <summary>
     ''' Makes a PDF of a file (as the attachment preview does before joining the attachments): a PDF stays as it
     ''' is, a picture becomes a page with the picture, a text file pages of its lines. The PDF is written to
-    ''' lCielovySubor, or over the file itself when that is empty. Other kinds of files cannot be converted here.
+    ''' lCielovySubor, or over the file itself when that is empty, and its path is returned. Other kinds of files
+    ''' cannot be converted here.
     ''' </summary>
-    Public Sub KonvertujNaPdf(ByVal lSubor As String, ByVal lCielovySubor As String)
+    Public Function KonvertujNaPdf(ByVal lSubor As String, ByVal lCielovySubor As String) As String
         Dim ciel As String = If(String.IsNullOrEmpty(lCielovySubor), lSubor, lCielovySubor)
         Dim data As Byte() = File.ReadAllBytes(lSubor)
         If data.Length >= 5 AndAlso Text.Encoding.ASCII.GetString(data, 0, 5) = "%PDF-" Then
             If ciel <> lSubor Then File.WriteAllBytes(ciel, data)
-            Return
+            Return ciel
         End If
         Dim strany As New List(Of Page)
         Dim a4 As New SizeF(827, 1169)
@@ -38,7 +39,8 @@ Partial Public Module Subory
             ps.SetPages(strany)
             ps.ExportToPdf(ciel)
         End Using
-    End Sub
+        Return ciel
+    End Function
 
     ''' <summary>PNG, JPEG, GIF, BMP or TIFF, by the first bytes of the file.</summary>
     Private Function JeObrazok(data As Byte()) As Boolean

@@ -83,7 +83,7 @@ End Class
 
 Public Class MyDSObjectList
     Public Name As String
-    Public Data As Object
+    Public Data As DataSourceItem
     Public Sub New()
         Me.New("", Nothing)
     End Sub

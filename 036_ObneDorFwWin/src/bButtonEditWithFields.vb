@@ -112,7 +112,7 @@ Public Class bButtonEditWithFields
             Dim Where = CriteriaOperator.Parse("ZoznamStlpcov.Tabulka=? and ZoznamStlpcov.Prednastaveny=? and ZoznamStlpcov.StlpcePostFix=?",
                                                Tabulka.ToString, 0, postfix)
             ' An empty postfix must match NULL, which "=?" cannot do, so isnull is used instead.
-            If IsEmpty(postfix) Then Where = CriteriaOperator.Parse("ZoznamStlpcov.Tabulka=? and ZoznamStlpcov.Prednastaveny=? and isnull(ZoznamStlpcov.StlpcePostFix)",
+            If postfix.IsEmpty Then Where = CriteriaOperator.Parse("ZoznamStlpcov.Tabulka=? and ZoznamStlpcov.Prednastaveny=? and isnull(ZoznamStlpcov.StlpcePostFix)",
                                                Tabulka.ToString, 0)
             Dim td As New GridVyberStlpec(GetType(Data.tStlpec), uow, EditAplikaciaWin, Where)
             td.UPanelGridVyber.BarButtonItemVyber1.Caption = My.Resources.Vložiť

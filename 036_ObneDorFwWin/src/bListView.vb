@@ -283,7 +283,7 @@ Partial Public Class bListView
         Dim EditDetailParametre = New EditDetailParametre()
         ' Oprava is the default and only the Novy branch switches it. Vymaz therefore opens the
         ' form in edit mode.
-        EditDetailParametre.EditMod = Data.EditMod.Oprava
+        EditDetailParametre.EditMod = EditMod.Oprava
         EditDetailParametre.ParentObject = ParentObject
         EditDetailParametre.DetailMember = DetailMember
         EditDetailParametre.ParentControl = Me
@@ -299,7 +299,7 @@ Partial Public Class bListView
                 EditDetailParametre.Uow = aEditFormTypelUow
                 EditDetailParametre.PanelGrid = Nothing
                 EditDetailParametre.PomocnyObjekt = IPomocnyObject
-                EditDetailParametre.EditMod = Data.EditMod.Novy
+                EditDetailParametre.EditMod = EditMod.Novy
             Case EditMod.Oprava, EditMod.Vymaz 'Volani editovania
                 If lEditObject Is Nothing Then Exit Sub
                 EditDetailParametre.EditObject = lEditObject
