@@ -33,5 +33,4 @@ Public Enum ePristup
     ' "Auto" and "not defined" defer to the group, as Skupina does.
     Auto = Skupina
     nedefinovany = Skupina
-    ' Names the backup and layout managers (036) use for no access.
 End Enum
