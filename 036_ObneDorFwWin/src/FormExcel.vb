@@ -93,11 +93,23 @@ Public Class FormExcel
         For lRiadok As Integer = 1 To lPocetRiadkov
             Dim lHodnoty(lPocetStlpcov - 1) As Object
             For lStlpec As Integer = 1 To lPocetStlpcov
-                lHodnoty(lStlpec - 1) = lSheet.Cell(lRiadok, lStlpec).GetFormattedString()
+                lHodnoty(lStlpec - 1) = DajTextBunky(lSheet.Cell(lRiadok, lStlpec))
             Next
             lTable.Rows.Add(lHodnoty)
         Next
         Return lTable
+    End Function
+
+    ''' <summary>
+    ''' The cell as Excel shows it. A date with a built-in date format (no format text, e.g. format 14)
+    ''' is shown as the system shows dates, since its formatted text would be the serial number.
+    ''' </summary>
+    Private Shared Function DajTextBunky(ByVal lBunka As ClosedXML.Excel.IXLCell) As String
+        If lBunka.DataType = ClosedXML.Excel.XLDataType.DateTime AndAlso String.IsNullOrEmpty(lBunka.Style.NumberFormat.Format) Then
+            Dim lDatum As DateTime = lBunka.GetDateTime()
+            Return If(lDatum.TimeOfDay = TimeSpan.Zero, lDatum.ToShortDateString(), lDatum.ToString())
+        End If
+        Return lBunka.GetFormattedString()
     End Function
 
 End Class
