@@ -4,16 +4,19 @@ Imports DevExpress.XtraPrinting
 Partial Public Module Subory
 
     ''' <summary>
-    ''' Makes a PDF of a file (as the attachment preview does before joining the attachments): a PDF stays as it
-    ''' is, a picture becomes a page with the picture, a text file pages of its lines. The PDF is written to
-    ''' lCielovySubor, or over the file itself when that is empty. Other kinds of files cannot be converted here.
+    ''' Makes a PDF of a file (as the attachment preview does before showing or joining attachments) and returns
+    ''' its path: lCielovySubor, else the file itself when its name ends in .pdf, else the name with ".pdf" added.
+    ''' A PDF stays as it is, a picture becomes a page with the picture, a text file pages of its lines; other
+    ''' kinds of files cannot be converted here. A PDF made earlier is kept when the file itself is gone.
     ''' </summary>
-    Public Sub KonvertujNaPdf(ByVal lSubor As String, ByVal lCielovySubor As String)
-        Dim ciel As String = If(String.IsNullOrEmpty(lCielovySubor), lSubor, lCielovySubor)
+    Public Function KonvertujNaPdf(ByVal lSubor As String, ByVal lCielovySubor As String) As String
+        Dim ciel As String = lCielovySubor
+        If String.IsNullOrEmpty(ciel) Then ciel = If(lSubor.EndsWith(".pdf", StringComparison.OrdinalIgnoreCase), lSubor, lSubor & ".pdf")
+        If Not File.Exists(lSubor) AndAlso File.Exists(ciel) Then Return ciel
         Dim data As Byte() = File.ReadAllBytes(lSubor)
         If data.Length >= 5 AndAlso Text.Encoding.ASCII.GetString(data, 0, 5) = "%PDF-" Then
             If ciel <> lSubor Then File.WriteAllBytes(ciel, data)
-            Return
+            Return ciel
         End If
         Dim strany As New List(Of Page)
         Dim a4 As New SizeF(827, 1169)
@@ -38,7 +41,8 @@ Partial Public Module Subory
             ps.SetPages(strany)
             ps.ExportToPdf(ciel)
         End Using
-    End Sub
+        Return ciel
+    End Function
 
     ''' <summary>PNG, JPEG, GIF, BMP or TIFF, by the first bytes of the file.</summary>
     Private Function JeObrazok(data As Byte()) As Boolean
