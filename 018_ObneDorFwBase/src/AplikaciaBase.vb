@@ -50,6 +50,9 @@ Partial Public Class AplikaciaBase
     Public Sub New(pBez As Boolean)
         Cesty = New Cesty(Me)
         ROTDict = New ROTDict()
+        ' Until a year is chosen at log-in, the data stand on the current calendar year and month
+        ' (settings and the audit log read ROT before that).
+        ROT = New AppRokObdobieTyp With {.AppRok = New AppRok With {.Rok = Now.Year.ToString()}, .Obdobie = Now.Month}
         If Not pBez Then AplikaciaData = Me
     End Sub
 

@@ -1,0 +1,37 @@
+// Stands in for the ISupportInitialize of the suite's layout items, tab control, list boxes, menus,
+// controllers and XPO collections: designer code wraps their set-up in BeginInit/EndInit (nothing to defer here).
+using System.ComponentModel;
+
+namespace DevExpress.XtraLayout
+{
+    public partial class BaseLayoutItem : ISupportInitialize { void ISupportInitialize.BeginInit() { } void ISupportInitialize.EndInit() { } }
+}
+namespace DevExpress.XtraTab
+{
+    public partial class XtraTabControl : ISupportInitialize { void ISupportInitialize.BeginInit() { } void ISupportInitialize.EndInit() { } }
+}
+namespace DevExpress.XtraEditors
+{
+    public partial class BaseListBoxControl : ISupportInitialize { void ISupportInitialize.BeginInit() { } void ISupportInitialize.EndInit() { } }
+}
+namespace DevExpress.XtraBars
+{
+    public partial class PopupMenu : ISupportInitialize { void ISupportInitialize.BeginInit() { } void ISupportInitialize.EndInit() { } }
+    public partial class BarAndDockingController : ISupportInitialize { void ISupportInitialize.BeginInit() { } void ISupportInitialize.EndInit() { } }
+}
+namespace DevExpress.XtraBars.Ribbon
+{
+    public partial class RibbonPage : ISupportInitialize { void ISupportInitialize.BeginInit() { } void ISupportInitialize.EndInit() { } }
+}
+namespace DevExpress.XtraTabbedMdi
+{
+    public partial class XtraTabbedMdiManager : ISupportInitialize { void ISupportInitialize.BeginInit() { } void ISupportInitialize.EndInit() { } }
+}
+namespace DevExpress.XtraPdfViewer.Bars
+{
+    public partial class PdfBarController : ISupportInitialize { void ISupportInitialize.BeginInit() { } void ISupportInitialize.EndInit() { } }
+}
+namespace DevExpress.Xpo
+{
+    public partial class XPBaseCollection : ISupportInitialize { void ISupportInitialize.BeginInit() { } void ISupportInitialize.EndInit() { } }
+}
