@@ -61,7 +61,7 @@ Partial Public Class bMDIMain
         Return Nothing
     End Function
 
-    Public Shared Okna As DictionaryOkna(Of String, Okno)
+    Public Shared Okna As New DictionaryOkna(Of String, Okno)
 
 
     Overridable Sub SetBarVisibility(Optional ByRef lBar1 As DevExpress.XtraBars.BarButtonItem = Nothing, Optional ByRef lBar2 As DevExpress.XtraBars.BarButtonItem = Nothing, Optional ByVal lVisible As Boolean = False)

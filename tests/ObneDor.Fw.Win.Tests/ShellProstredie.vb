@@ -45,7 +45,7 @@ Public NotInheritable Class ShellProstredie
         AddHandler sledovac.Tick,
             Sub()
                 Dim okno = AplikaciaWin.MainForm
-                If hotovo OrElse okno Is Nothing OrElse Not okno.Visible Then Return
+                If hotovo OrElse okno Is Nothing OrElse Not okno.Visible OrElse Not okno.Loaded Then Return
                 hotovo = True
                 sledovac.Stop()
                 Try

@@ -13,7 +13,10 @@ Public Class ShellStartTesty
             p.Spusti(Sub(okno)
                          polozky.AddRange(okno.BarSYSTEMSystem.ItemLinks.Select(Function(l) l.Item.Name))
                          Dim obrazok As New Bitmap(okno.Width, okno.Height)
-                         okno.DrawToBitmap(obrazok, New Rectangle(0, 0, okno.Width, okno.Height))
+                         Application.DoEvents()
+                         Using g = Graphics.FromImage(obrazok)
+                             g.CopyFromScreen(okno.Location, Point.Empty, okno.Size)
+                         End Using
                          obrazok.Save(If(Environment.GetEnvironmentVariable("SHELL_SCREENSHOT"), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "shell-start.png")), Imaging.ImageFormat.Png)
                      End Sub)
             Assert.True(File.Exists(Path.Combine(p.Adresar, "DatoveProstredia.db")))

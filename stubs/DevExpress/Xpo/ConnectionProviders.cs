@@ -28,6 +28,7 @@ namespace DevExpress.Xpo.DB
             fromString["Postgres"] = PostgreSqlConnectionProvider.CreateProviderFromString;
             fromString["MSSqlServer"] = MSSqlConnectionProvider.CreateProviderFromString;
             fromString["MSAccess"] = AccessConnectionProvider.CreateProviderFromString;
+            fromString["XmlDataSet"] = DataSetDataStore.CreateProviderFromString;
         }
         public static void RegisterDataStoreProvider(string providerKey, DataStoreCreationFromStringDelegate createFromStringDelegate) { lock (fromString) fromString[providerKey] = createFromStringDelegate; }
         public static void RegisterDataStoreProvider(string connectionTypeShortName, DataStoreCreationFromConnectionDelegate createFromConnectionDelegate) { lock (fromConnection) fromConnection[connectionTypeShortName] = createFromConnectionDelegate; }
