@@ -32,3 +32,23 @@ namespace DevExpress.XtraLayout
 {
     public partial class SplitterItem { public bool Inverted { get; set; } }
 }
+
+namespace DevExpress.XtraBars
+{
+    // The designers bracket popup menus with BeginInit/EndInit; nothing to defer here.
+    public partial class PopupMenu : System.ComponentModel.ISupportInitialize
+    {
+        void System.ComponentModel.ISupportInitialize.BeginInit() { }
+        void System.ComponentModel.ISupportInitialize.EndInit() { }
+    }
+}
+
+namespace DevExpress.XtraEditors
+{
+    // The designers bracket list boxes with BeginInit/EndInit; nothing to defer here.
+    public partial class BaseListBoxControl : System.ComponentModel.ISupportInitialize
+    {
+        void System.ComponentModel.ISupportInitialize.BeginInit() { }
+        void System.ComponentModel.ISupportInitialize.EndInit() { }
+    }
+}
