@@ -10,13 +10,8 @@ namespace DevExpress.XtraTab
 {
     public partial class XtraTabControl : ISupportInitialize { void ISupportInitialize.BeginInit() { } void ISupportInitialize.EndInit() { } }
 }
-namespace DevExpress.XtraEditors
-{
-    public partial class BaseListBoxControl : ISupportInitialize { void ISupportInitialize.BeginInit() { } void ISupportInitialize.EndInit() { } }
-}
 namespace DevExpress.XtraBars
 {
-    public partial class PopupMenu : ISupportInitialize { void ISupportInitialize.BeginInit() { } void ISupportInitialize.EndInit() { } }
     public partial class BarAndDockingController : ISupportInitialize { void ISupportInitialize.BeginInit() { } void ISupportInitialize.EndInit() { } }
 }
 namespace DevExpress.XtraBars.Ribbon
