@@ -13,7 +13,9 @@ Public Class ShellStartTesty
             p.Spusti(Sub(okno)
                          polozky.AddRange(okno.BarSYSTEMSystem.ItemLinks.Select(Function(l) l.Item.Name))
                          Dim obrazok As New Bitmap(okno.Width, okno.Height)
+                         okno.Bounds = New Rectangle(0, 0, 1024, 700)
                          Application.DoEvents()
+                         obrazok = New Bitmap(okno.Width, okno.Height)
                          Using g = Graphics.FromImage(obrazok)
                              g.CopyFromScreen(okno.Location, Point.Empty, okno.Size)
                          End Using
