@@ -30,7 +30,7 @@ Public Class ShellPrihlasenieTesty
     End Sub
 
     ''' <summary>frmZmenaHesla takes a new password only when both entries match; the user then logs in with it.</summary>
-    <Fact(Skip:="Open: frmZmenaHesla.InitializeComponent stops on an invalid cast")>
+    <Fact(Skip:="Open: frmZmenaHesla opens; confirming a matching new password answers Cancel instead of OK")>
     Public Sub ZmenaHesla_LenPriZhode_PotomPlatiNoveHeslo()
         Using p As New ShellProstredie()
             Assert.True(p.AppWin.PrihlasenieUzivatela(p.AppWin, True))

@@ -30,3 +30,12 @@ namespace DevExpress.Xpo
 {
     public partial class XPBaseCollection : ISupportInitialize { void ISupportInitialize.BeginInit() { } void ISupportInitialize.EndInit() { } }
 }
+namespace DevExpress.XtraLayout
+{
+    /// <summary>A layout control is the style controller of the editors it holds (designer code sets it as their StyleController).</summary>
+    public partial class LayoutControl : XtraEditors.IStyleController
+    {
+        readonly global::DevExpress.Utils.AppearanceObject stylAppearance = new global::DevExpress.Utils.AppearanceObject();
+        global::DevExpress.Utils.AppearanceObject XtraEditors.IStyleController.Appearance => stylAppearance;
+    }
+}
