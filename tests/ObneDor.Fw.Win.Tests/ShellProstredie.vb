@@ -6,7 +6,7 @@
 ''' (Aplikacia.cfg's CestaDatoveProstredia), the maker's monitor service on this machine, then
 ''' AplikaciaWin.Start with the MDI window type.
 ''' </summary>
-Public NotInheritable Class ShellProstredie
+Partial Public NotInheritable Class ShellProstredie
     Implements IDisposable
 
     Public ReadOnly Adresar As String = Path.Combine(Path.GetTempPath(), "fwwin-" & Guid.NewGuid().ToString("N"))

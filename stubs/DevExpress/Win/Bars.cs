@@ -608,8 +608,9 @@ namespace DevExpress.XtraBars
         public BarManagerProperties PropertiesBar { get; } = new BarManagerProperties();
         public LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new LookAndFeel.UserLookAndFeel(null);
         public object AppearancesBar { get; set; }
-        public object PropertiesDocking { get; set; }
+        public DockingProperties PropertiesDocking { get; } = new DockingProperties();
     }
+    public partial class DockingProperties { public Docking2010.Views.DockingViewStyle ViewStyle { get; set; } }
     /// <summary>The bar manager of a form.</summary>
     public partial class BarManager : Component, ISupportInitialize
     {
