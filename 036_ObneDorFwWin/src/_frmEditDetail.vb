@@ -301,6 +301,13 @@ Public Class _frmEditDetail
         _editObject?.Save()
         If EDP Is Nothing OrElse EDP.Commit Then _uow?.CommitChanges()
         RaiseEvent AfterSave()
+        ' The grid the form was opened from hears of the stored record (its hooks) and shows it.
+        Dim panel = PanelGridParent
+        If panel IsNot Nothing Then
+            If _editMod = EditMod.Novy Then panel.UdalostUlozeniaNovyZaznam(_editObject)
+            panel.VyvolajZmenaGriduZEditFormu(Me, _editObject, EDP.Commit, eSaveStatus.Saved)
+            If EDP.Commit Then panel.RefreshGrid()
+        End If
         Return True
     End Function
 
