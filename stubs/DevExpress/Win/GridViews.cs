@@ -438,7 +438,7 @@ namespace DevExpress.XtraGrid.Views.Base
         GridColumn focusedColumn;
         int selectionLock;
         protected bool UpdatingRows;
-        /// <summary>Rebuilds the shown rows from the data source (sorted by SortInfo, filtered by the find text and CustomRowFilter).</summary>
+        /// <summary>Rebuilds the shown rows from the data source (sorted by SortInfo, filtered by the active filter, the find text and CustomRowFilter).</summary>
         protected void ReloadRows()
         {
             var list = LookUpData.GetList(GridControl?.DataSource);
@@ -448,6 +448,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 var r = list[i];
                 bool vis = true;
                 if (CustomRowFilter != null) { var e = new CustomRowFilterEventArgs(i, true); CustomRowFilter(this, e); if (e.Handled) vis = e.Visible; }
+                if (vis && ActiveFilterEnabled && !string.IsNullOrEmpty(activeFilterString)) vis = new DevExpress.Xpo.Helpers.ObjectEvaluator(null).Fit(r, ActiveFilterCriteria);
                 if (vis && !string.IsNullOrEmpty(FindFilterText)) vis = Columns.Any(c => c.Visible && (GetColumnValue(r, c, i)?.ToString() ?? "").IndexOf(FindFilterText, StringComparison.CurrentCultureIgnoreCase) >= 0);
                 if (vis) rows.Add(r);
             }
@@ -675,7 +676,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool ValidateEditor() => true;
         // filtering, finding, sorting
         string activeFilterString = "";
-        public string ActiveFilterString { get => activeFilterString; set { activeFilterString = value ?? ""; ColumnFilterChanged?.Invoke(this, EventArgs.Empty); } }
+        public string ActiveFilterString { get => activeFilterString; set { activeFilterString = value ?? ""; if (GridControl != null) OnDataChanged(); ColumnFilterChanged?.Invoke(this, EventArgs.Empty); } }
         public CriteriaOperator ActiveFilterCriteria { get => string.IsNullOrEmpty(activeFilterString) ? null : CriteriaOperator.Parse(activeFilterString); set { ActiveFilterString = ReferenceEquals(value, null) ? "" : value.ToString(); } }
         public bool ActiveFilterEnabled { get; set; } = true;
         public ViewFilter ActiveFilter => new ViewFilter(this);
