@@ -70,4 +70,54 @@ Public Class GridPanelTesty
             Assert.Equal({"Žilinský"}, videne)
         End Using
     End Sub
+
+    ''' <summary>Opens the region code list in the generic picker over the given rows and runs the check on its grid panel.</summary>
+    Friend Shared Sub NaKrajoch(p As ShellProstredie, kraje As String(), co As Action(Of frmVyberZGridu, uPanelGrid))
+        Dim uow As New UnitOfWorkSun(p.AppData)
+        For Each k In kraje
+            Dim kraj As New tKraj(uow) With {.Kraj = k, .KrajKod = k.Substring(0, 2).ToUpper()}
+        Next
+        uow.CommitChanges()
+        Dim chyba As Exception = Nothing
+        Using KedSaOtvori(Of frmVyberZGridu)(
+            Sub(f)
+                Try
+                    co(f, Prvok(Of uPanelGrid)(f, "UPanelGridVyber"))
+                Catch ex As Exception
+                    chyba = ex
+                End Try
+                If Not f.IsDisposed Then f.Close()
+            End Sub)
+            AplikaciaWin.ZobrazGridZaTypTabuly(p.AppWin, GetType(tKraj), EditMod.Oprava)
+        End Using
+        If chyba IsNot Nothing Then Throw New Exception("check on the grid failed", chyba)
+    End Sub
+
+    Friend Shared Function Riadky(panel As uPanelGrid, pole As String) As String()
+        Return Enumerable.Range(0, panel.GridView.RowCount).Select(Function(i) CStr(panel.GridView.GetRowCellValue(i, pole))).ToArray()
+    End Function
+
+    Friend Shared Sub Klik(panel As uPanelGrid, polozka As String)
+        panel.BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = polozka).PerformClick()
+    End Sub
+
+    ''' <summary>Filter by the focused cell's value keeps only the rows with that value (a fresh environment's grid
+    ''' holds the key column only); cancelling the filter brings all rows back.</summary>
+    <Fact>
+    Public Sub Grid_FilterPodlaHodnoty()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            NaKrajoch(p, {"Nitriansky", "Košický", "Trnavský"},
+                Sub(f, panel)
+                    Dim v = panel.GridView
+                    v.FocusedColumn = v.Columns("Oid")
+                    v.FocusedRowHandle = 1
+                    Dim vybrany = CStr(v.GetRowCellValue(1, "Kraj"))
+                    Klik(panel, "BarButtonItemFilterHodnota")
+                    Assert.Equal({vybrany}, Riadky(panel, "Kraj"))
+                    Klik(panel, "BarButtonItemZrusitFilter")
+                    Assert.Equal(3, v.RowCount)
+                End Sub)
+        End Using
+    End Sub
 End Class
