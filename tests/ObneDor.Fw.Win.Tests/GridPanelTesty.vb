@@ -28,6 +28,7 @@ Public Class GridPanelTesty
                     f.Close()
                 End Sub)
                 AplikaciaWin.ZobrazGridZaTypTabuly(p.AppWin, GetType(tKraj), EditMod.Oprava)
+                Application.DoEvents() ' a close the dialog posted must not reach the next window that gets its handle (Mono reuses them)
             End Using
             Assert.Equal({"Bratislavský", "Košický"}, videne.OrderBy(Function(x) x).ToArray())
         End Using
@@ -62,6 +63,7 @@ Public Class GridPanelTesty
                         f.Close()
                     End Sub)
                     AplikaciaWin.ZobrazGridZaTypTabuly(p.AppWin, GetType(tKraj), EditMod.Oprava)
+                    Application.DoEvents()
                 End Using
             End Using
             Assert.Equal({"TextEditKraj", "TextEditKrajKod"}, editory)
@@ -89,6 +91,7 @@ Public Class GridPanelTesty
                 If Not f.IsDisposed Then f.Close()
             End Sub)
             AplikaciaWin.ZobrazGridZaTypTabuly(p.AppWin, GetType(tKraj), EditMod.Oprava)
+            Application.DoEvents()
         End Using
         If chyba IsNot Nothing Then Throw New Exception("check on the grid failed", chyba)
     End Sub
