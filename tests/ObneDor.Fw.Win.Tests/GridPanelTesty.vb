@@ -123,4 +123,47 @@ Public Class GridPanelTesty
                 End Sub)
         End Using
     End Sub
+
+    ''' <summary>Bulk change of the record owner (_frmHromadnaZmena through HromadnaZmenaVlastnikZaznamu, the
+    ''' grid's Owner item, with the owner-change right a product registers): the owner picked is written to the
+    ''' selected row only.</summary>
+    <Fact>
+    Public Sub Grid_HromadnaZmenaVlastnika()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            Using uow As New UnitOfWorkSun(p.AppData)
+                Opravnenie.VytvorTypOpravnenia(uow, eAplikaciaTyp.Data, "ZmenaVlastnikaZaznamu", "Zmena vlastníka záznamu", "Systém", ePristup.Povolené)
+                uow.CommitChanges()
+            End Using
+            Call New Konverzie(p.AppData, EcoSpustit.Vsetko).PoNaplnenieDatPoPoradi(True)
+            p.AppData.NacitajOpravnenieAktualnehoUzivatela(False)
+            Dim druhy As Guid
+            Using uow As New UnitOfWorkSun(p.AppData)
+                Dim u As New tUzivatel(uow) With {.LoginMeno = "Druhy"}
+                uow.CommitChanges()
+                druhy = u.Oid
+            End Using
+            Dim vybrany As String = Nothing
+            DevExpress.XtraEditors.XtraMessageBox.Answer = Function(t, c, b) If(b = MessageBoxButtons.YesNo OrElse b = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
+            Try
+                NaKrajoch(p, {"Nitriansky", "Košický", "Trnavský"},
+                    Sub(f, panel)
+                        panel.GridView.FocusedRowHandle = 1
+                        panel.GridView.SelectRow(1)
+                        vybrany = CStr(panel.GridView.GetRowCellValue(1, "Kraj"))
+                        Using KedSaOtvori(Of HromadnaZmenaVlastnikZaznamu)(
+                            Sub(h)
+                                Prvok(Of ucZmenaLookUp)(h, "UcZmenaLookUpStav").Editor.EditValue = panel.Uow.GetObjectByKey(Of tUzivatel)(druhy)
+                                Prvok(Of Button)(h, "BSimpleButtonZapisat").PerformClick()
+                            End Sub)
+                            Klik(panel, "BarButtonItemVlastnik")
+                        End Using
+                    End Sub)
+            Finally
+                DevExpress.XtraEditors.XtraMessageBox.Answer = Nothing
+            End Try
+            Dim vlastnici = New XPCollection(Of tKraj)(New UnitOfWorkSun(p.AppData)).ToDictionary(Function(k) k.Kraj, Function(k) k.VlastnikZaznamu)
+            Assert.Equal({vybrany}, vlastnici.Where(Function(kv) kv.Value = druhy).Select(Function(kv) kv.Key).ToArray())
+        End Using
+    End Sub
 End Class
