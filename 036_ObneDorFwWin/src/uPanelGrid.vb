@@ -123,7 +123,7 @@ Partial Public Class uPanelGrid
     ''' </summary>
     Public VybranyObjectMulti As XPCollectionSun
     Public ColSpecialnePreTlac As XPCollectionSunDisplay
-    Public Data As uPanelGridData
+    Public Data As New uPanelGridData(Me)
     Public Rezim As ePanelRezim
     Public EditForm As System.Type
     Public AktualnyDrop As DropType
@@ -133,7 +133,7 @@ Partial Public Class uPanelGrid
     Public DetailMember As String
     Public detailFilter As CriteriaOperator
     Public AktualnyRiadok As Object
-    Public ChildPanels As List(Of bPanelData)
+    Public ChildPanels As New List(Of bPanelData)
     Friend SetGridStyles As Boolean
     Public ZakazEdit As Boolean
     Public AnotherAddEditHandler As Boolean
