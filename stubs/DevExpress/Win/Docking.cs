@@ -159,7 +159,7 @@ namespace DevExpress.XtraBars.Docking2010.Views
     {
         readonly BaseView view;
         public BaseViewController(BaseView v) { view = v; }
-        public bool Activate(BaseDocument d) { d?.Form?.Activate(); return d != null; }
+        public bool Activate(BaseDocument d) { view.LoadDeferred(d); d?.Form?.Activate(); return d != null; }
         public bool Close(BaseDocument d) { d?.Form?.Close(); return d != null; }
         public void CloseAll() { foreach (var d in view.Documents.ToList()) Close(d); }
         public void CloseAllButThis(BaseDocument doc) { foreach (var d in view.Documents.ToList()) if (d != doc) Close(d); }
@@ -216,6 +216,12 @@ namespace DevExpress.XtraBars.Docking2010.Views
         {
             var d = Documents[c]; if (d != null) return d;
             d = CreateDocument(c); d.Control = c; d.Caption = c.Text; Documents.Add(d);
+            Attach(d, c);
+            DocumentAdded?.Invoke(this, new DocumentEventArgs(d));
+            return d;
+        }
+        void Attach(BaseDocument d, Control c)
+        {
             if (c is Form f)
             {
                 if (Manager?.MdiParent != null && !f.IsMdiChild && !f.TopLevel == false) { try { f.MdiParent = Manager.MdiParent; } catch { } }
@@ -223,11 +229,18 @@ namespace DevExpress.XtraBars.Docking2010.Views
                 f.FormClosed += (s, e) => { Documents.Remove(d); if (ActiveDocument == d) ActiveDocument = null; DocumentClosed?.Invoke(this, new DocumentEventArgs(d)); DocumentRemoved?.Invoke(this, new DocumentEventArgs(d)); };
                 f.TextChanged += (s, e) => d.Caption = f.Text;
             }
-            DocumentAdded?.Invoke(this, new DocumentEventArgs(d));
-            return d;
+        }
+        /// <summary>A document added by caption and control name gets its control from QueryControl when it is first activated (deferred load).</summary>
+        internal void LoadDeferred(BaseDocument d)
+        {
+            if (d == null || d.Control != null || !Documents.Contains(d)) return;
+            var q = new QueryControlEventArgs(d); QueryControl?.Invoke(this, q);
+            if (q.Control == null) return;
+            d.Control = q.Control; Attach(d, q.Control);
+            if (q.Control is Form f && f.IsMdiChild) f.Show();
         }
         public BaseDocument AddDocument(Control c, string caption) { var d = AddDocument(c); d.Caption = caption; return d; }
-        public BaseDocument AddDocument(string caption, string controlName) { var d = CreateDocument(new Control()); d.Caption = caption; d.ControlName = controlName; var q = new QueryControlEventArgs(d); QueryControl?.Invoke(this, q); d.Control = q.Control; Documents.Add(d); return d; }
+        public BaseDocument AddDocument(string caption, string controlName) { var d = CreateDocument(new Control()); d.Control = null; d.Caption = caption; d.ControlName = controlName; Documents.Add(d); DocumentAdded?.Invoke(this, new DocumentEventArgs(d)); return d; }
         public void ActivateDocument(Control c) { var d = Documents[c]; if (d != null) Controller.Activate(d); else (c as Form)?.Activate(); }
         public void BeginInit() { }
         public void EndInit() { }
