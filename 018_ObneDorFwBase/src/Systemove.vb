@@ -176,7 +176,12 @@ Public Module Systemove
 
     ''' <summary> Počet GDI objektov tohto procesu. </summary>
     Public Function GetGdiHandleCount() As Integer
-        Return GetGuiResources(Process.GetCurrentProcess.Handle, 0)
+        Try
+            Return GetGuiResources(Process.GetCurrentProcess.Handle, 0)
+        Catch ex As EntryPointNotFoundException
+            ' No user32 (Mono on Linux): the process's handle count instead.
+            Return Process.GetCurrentProcess.HandleCount
+        End Try
     End Function
 
     ''' <summary> True, keď priečinok existuje, ale nedá sa z neho čítať. </summary>
