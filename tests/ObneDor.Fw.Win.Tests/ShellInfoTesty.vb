@@ -22,15 +22,62 @@ Public Class ShellInfoTesty
         Assert.Contains("Druhý riadok", texty.Last())
     End Sub
 
-    ''' <summary>The unhandled-error handler writes the error to the error log before showing it.</summary>
-    <Fact(Skip:="Open: GlobalError writes no error.log line under this run yet")>
+    ''' <summary>
+    ''' The handler the program joins to Application.ThreadException writes the error to the error log
+    ''' (Error.txt in the working folder). Its ErrorForm is not shown here: Mono's Environment.UserInteractive
+    ''' is always False, which the handler reads as a non-interactive session.
+    ''' </summary>
+    <Fact>
     Public Sub GlobalError_ZapiseChybuDoLogu()
         Using p As New ShellProstredie()
-            Using KedSaOtvori(Of ErrorForm)(Sub(f) f.Close())
-                GlobalError.ShowErrorForm(New InvalidOperationException("skúšobná chyba"), p.AppWin, "Test")
+            AppDomain.CurrentDomain.SetData(NameOf(AplikaciaWin), p.AppWin)
+            Try
+                GlobalError.MyThreadHandler(Nothing, New Threading.ThreadExceptionEventArgs(New InvalidOperationException("skúšobná chyba")))
+            Finally
+                AppDomain.CurrentDomain.SetData(NameOf(AplikaciaWin), Nothing)
+            End Try
+            Dim log = Path.Combine(Directory.GetCurrentDirectory(), GlobalDataError.ErrorLogFile)
+            Assert.Contains("InvalidOperationException - skúšobná chyba", File.ReadAllText(log))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' ErrorForm as GlobalError.ShowErrorForm opens it: the message and the function in the description,
+    ''' the error's type in the heading, the report with the stack; OK closes it. A message marked to be
+    ''' shown as a warning gets the "Pozor" title and no type.
+    ''' </summary>
+    <Fact>
+    Public Sub ErrorForm_UkazeChybuAVarovanie()
+        Using p As New ShellProstredie()
+            Assert.True(p.AppWin.PrihlasenieUzivatela(p.AppWin, True))
+            Dim chyba As Exception
+            Try
+                Throw New InvalidOperationException("skúšobná chyba")
+            Catch ex As Exception
+                chyba = ex
+            End Try
+            Dim popis As String = Nothing
+            Dim typ As String = Nothing
+            Dim zasobnik As String = Nothing
+            Using f As New ErrorForm(chyba, "Test", p.AppWin),
+                  sledovac = KedSaOtvori(Of ErrorForm)(Sub(okno)
+                                                popis = Prvok(Of Control)(okno, "BMemoPopis").Text
+                                                typ = Prvok(Of Control)(okno, "BLabelTyp").Text
+                                                zasobnik = Prvok(Of Control)(okno, "BMemoCallStack").Text
+                                                Prvok(Of Button)(okno, "BSimpleButtonOK").PerformClick()
+                                            End Sub)
+                f.ShowDialog()
+                Assert.Equal("Chyba", f.Text)
             End Using
-            Dim logy = Directory.GetFiles(p.AppData.Cesty.Adresar, GlobalError.ErrorLogFile, SearchOption.AllDirectories)
-            Assert.Contains(logy, Function(s) File.ReadAllText(s).Contains("skúšobná chyba"))
+            Assert.Equal("skúšobná chyba" & vbCrLf & "Test", popis)
+            Assert.Equal(GetType(InvalidOperationException).ToString(), typ)
+            Assert.Contains("ErrorForm_UkazeChybuAVarovanie", zasobnik)
+
+            Using f As New ErrorForm(New Exception(GlobalDataError.VlastneErrory.ZobrazPozorNamiestoErrorASchovajStacktrace & "Doklad je uzavretý"), "", p.AppWin)
+                Assert.Equal("Pozor", f.Text)
+                Assert.Equal("Doklad je uzavretý", Prvok(Of Control)(f, "BMemoPopis").Text.Trim())
+                Assert.Equal(" ", Prvok(Of Control)(f, "BLabelTyp").Text)
+            End Using
         End Using
     End Sub
 End Class
