@@ -50,7 +50,7 @@ namespace DevExpress.XtraEditors
     /// <summary>A push button: a Windows Forms Button.</summary>
     public partial class BaseButton : Button
     {
-        public BaseButton() { LookAndFeel = new LookAndFeel.UserLookAndFeel(this); }
+        public BaseButton() { LookAndFeel = new LookAndFeel.UserLookAndFeel(this); CreatePainter(); }
         public LookAndFeel.UserLookAndFeel LookAndFeel { get; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public AppearanceObject AppearanceHovered { get; } = new AppearanceObject();
