@@ -114,7 +114,7 @@ Partial Public Class uPanelGrid
     Public SplitContainerControl1 As DevExpress.XtraEditors.SplitContainerControl
     Public SplitterPosition As Integer
     Public GridColumnVersion As String
-    Public ToolbarVyberPrvky As List(Of ToolbarHelper)
+    Public ToolbarVyberPrvky As New List(Of ToolbarHelper)
     Public PrvyKratNacitavamRozlozenie As Boolean
     Public XmlNastavenieFileName As String
     Public VybranyObject As XPObjectObneDor
@@ -167,7 +167,7 @@ Partial Public Class uPanelGrid
     ''' tuned at run time.
     ''' </summary>
     Private Const RefreshTimerInterval As Integer = 250
-    Public FormatConditionsList As List(Of bStyleFormatConditionStatic)
+    Public FormatConditionsList As New List(Of bStyleFormatConditionStatic)
     Public oSunMapaGridHelper As SunMapaGridHelper
     Public ChildpanelOznacovanieVX As Boolean
     Private _dataSource As Object
@@ -294,7 +294,7 @@ Partial Public Class uPanelGrid
     ''' A Tuple cannot be changed after creation, so altering either value means assigning a new
     ''' tuple. The field starts as Nothing, so Item1 and Item2 can only be read after a null check.
     ''' </summary>
-    Public NedavajTypObjektuDoNazvuDCSuboru As Tuple(Of Boolean, String)
+    Public NedavajTypObjektuDoNazvuDCSuboru As Tuple(Of Boolean, String) = Tuple.Create(False, String.Empty)
     Public NerobSelectedRow As Boolean
     Private UzBolVymazCommit As Boolean
     Public NechcemEditEnter As Boolean
