@@ -336,6 +336,7 @@ namespace DevExpress.Xpo
             var rows = Session.SelectData(classInfo, props, criteria, groups.Count > 0 ? groups : null, GroupCriteria, SelectDeleted, SkipReturnedRecords, TopReturnedRecords, sorting);
             records = rows.Select(r => new ViewRecord(this, r)).ToList();
             if (!ReferenceEquals(Filter, null)) { var ev = new ObjectEvaluator(Session); records = records.Where(r => ev.Fit(r, Filter)).ToList(); }
+            ListChanged?.Invoke(this, new ListChangedEventArgs(ListChangedType.Reset, -1));
         }
         List<ViewRecord> Records { get { if (records == null) Reload(); return records; } }
         public int Count => Records.Count;
@@ -356,7 +357,7 @@ namespace DevExpress.Xpo
         public object AddNew() => throw new NotSupportedException();
         public bool AllowNew => false; public bool AllowEdit => false; public bool AllowRemove => false; public bool SupportsChangeNotification => false; public bool SupportsSearching => false; public bool SupportsSorting => false;
         public bool IsSorted => false; public PropertyDescriptor SortProperty => null; public ListSortDirection SortDirection => ListSortDirection.Ascending;
-        public event ListChangedEventHandler ListChanged { add { } remove { } }
+        public event ListChangedEventHandler ListChanged;
         public void AddIndex(PropertyDescriptor property) { } public void ApplySort(PropertyDescriptor property, ListSortDirection direction) { } public int Find(PropertyDescriptor property, object key) => -1;
         public void RemoveIndex(PropertyDescriptor property) { } public void RemoveSort() { }
     }
