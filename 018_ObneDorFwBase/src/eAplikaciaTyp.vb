@@ -57,7 +57,8 @@ Public Enum eAplikaciaTyp
     Ucto = 1025
     Web = 1026
     ' Modules the windows framework names (values above the existing ones, unique).
-    Nedefinovany = Nedefinovana
+    ' A window's ModulLock left unset (Nothing, 0) is the one bXtraForm takes as no module lock.
+    Nedefinovany = All
     Teho = 2001
     TechnickeZhodnotenie = 2002
     InfoLic = 2003
@@ -79,7 +80,8 @@ Public Enum eAplikaciaTyp
     NEDEF = None
     Null = None
     Nedefinovane = Nedefinovana
-    Neurcene = Nedefinovana
+    ' The main window's default ModulLock for the windows it opens: no module lock, as Nedefinovany.
+    Neurcene = Nedefinovany
     PAMAG = Pam
     PROF = Pro
     VYROB_PU = Pu
