@@ -98,7 +98,8 @@ Public Class NastaveniaFw : Inherits NastaveniaCore
                 Else
                     laziv = DataSpolFun.AktualnyUzivatelAleboSkupina(oAplikaciaData, Nothing)
                 End If
-                ' laziv must not be Nothing here, or reading Oid throws.
+                ' Before a log-in (the login's list of environments) there is no user: the defaults below, kept nowhere.
+                If laziv Is Nothing Then Return New tNastaveniaUzivatel(Uow) With {.GridFocusedRow = True, .GridLine = True, .PruhNadpis = ePruhNadpis.ZobrazovaťJednofarebný}
                 Dim xpFwNastavenia As New XPCollectionSun(Of tNastaveniaUzivatel)(Uow, CriteriaOperator.Parse("Uzivatel.Oid=?", laziv.Oid), New SortProperty() {})
                 If xpFwNastavenia.Count = 0 Then
                     nastavenie = New tNastaveniaUzivatel(Uow)
