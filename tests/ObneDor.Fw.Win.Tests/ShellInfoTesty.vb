@@ -60,7 +60,7 @@ Public Class ShellInfoTesty
             Dim typ As String = Nothing
             Dim zasobnik As String = Nothing
             Using f As New ErrorForm(chyba, "Test", p.AppWin),
-                  sledovac = KedSaOtvori(Of ErrorForm)(Sub(okno)
+                  sledovac = KedSaUkaze(Of ErrorForm)(Sub(okno)
                                                 popis = Prvok(Of Control)(okno, "BMemoPopis").Text
                                                 typ = Prvok(Of Control)(okno, "BLabelTyp").Text
                                                 zasobnik = Prvok(Of Control)(okno, "BMemoCallStack").Text

@@ -2,7 +2,7 @@
 Public Class ShellPrihlasenieTesty
 
     ''' <summary>The login dialog refuses a wrong password with a message, then logs the user in with the right one.</summary>
-    <Fact(Skip:="Open: the login dialog is disposed before the second try under this run yet")>
+    <Fact>
     Public Sub PrihlasovaciDialog_ZleHesloOdmietne_SpravnePrihlasi()
         Using p As New ShellProstredie(autoLogin:=False)
             Dim hlasky As New List(Of String)
@@ -11,7 +11,7 @@ Public Class ShellPrihlasenieTesty
                                                                Return DialogResult.OK
                                                            End Function
             Try
-                Using KedSaOtvori(Of PrihlasovaciForm)(
+                Using KedSaUkaze(Of PrihlasovaciForm)(
                     Sub(f)
                         f.TextMeno.Text = "Administrátor"
                         f.TextHeslo.Text = "zle-heslo"
@@ -30,7 +30,7 @@ Public Class ShellPrihlasenieTesty
     End Sub
 
     ''' <summary>frmZmenaHesla takes a new password only when both entries match; the user then logs in with it.</summary>
-    <Fact(Skip:="Open: frmZmenaHesla opens; confirming a matching new password answers Cancel instead of OK")>
+    <Fact>
     Public Sub ZmenaHesla_LenPriZhode_PotomPlatiNoveHeslo()
         Using p As New ShellProstredie()
             Assert.True(p.AppWin.PrihlasenieUzivatela(p.AppWin, True))
@@ -43,7 +43,7 @@ Public Class ShellPrihlasenieTesty
             Dim vysledok As DialogResult
             Try
                 Using f As New frmZmenaHesla(p.AppWin) With {.VybranyUzivatel = uzivatel}
-                    Using KedSaOtvori(Of frmZmenaHesla)(
+                    Using KedSaUkaze(Of frmZmenaHesla)(
                         Sub(okno)
                             Prvok(Of Control)(okno, "BTextEditNoveHeslo").Text = "tajne1"
                             Prvok(Of Control)(okno, "BTextEditOpakovaneHeslo").Text = "tajne2"

@@ -17,14 +17,14 @@ Public Class ShellProstrediaTesty
     End Sub
 
     ''' <summary>The list opened from the login dialog offers the environments; the one picked (Vybrať) comes back to the login.</summary>
-    <Fact(Skip:="Open: uPanelGrid.InitializeComponent stops on a late-bound member set to Nothing")>
+    <Fact>
     Public Sub ZoznamProstredi_VybraneProstredieSaVrati()
         Using p As New ShellProstredie()
             Dim sprava As New SpravaDatovehoProstredia(p.AppWin)
             Assert.True(sprava.AutoStart(True, "", "", False))
             Dim druhe As New tDatoveProstredie(sprava.UowDP) With {.Nazov = "Druhe", .XpoProvider = eXPOProviders.SQLite, .Databaza = Path.Combine(p.Adresar, "druhe.db")}
             sprava.UowDP.CommitChanges()
-            Using KedSaOtvori(Of GridDatoveProstrediaN)(
+            Using KedSaUkaze(Of GridDatoveProstrediaN)(
                 Sub(f)
                     Dim panel = Prvok(Of uPanelGridDatoveProstredia)(f, "UPanelGridDatoveProstredia1")
                     Dim view = panel.GridView

@@ -18,3 +18,26 @@ Partial Public NotInheritable Class ShellProstredie
         Throw New TimeoutException("the heartbeat wrote no row")
     End Function
 End Class
+
+Public Module ShellDialogyShell
+    ''' <summary>
+    ''' As KedSaOtvori, but answers only once the form is shown in full, as a user sees it (a framework
+    ''' form has run its Shown handler: Loaded). Mono raises Shown from inside Show, where timer ticks
+    ''' may already run.
+    ''' </summary>
+    Public Function KedSaUkaze(Of T As Form)(odpoved As Action(Of T)) As Timer
+        Dim sledovac As New Timer With {.Interval = 150}
+        Dim hotovo As Boolean = False
+        AddHandler sledovac.Tick,
+            Sub()
+                If hotovo Then Return
+                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso (TypeOf x IsNot bXtraForm OrElse DirectCast(CObj(x), bXtraForm).Loaded))
+                If f Is Nothing Then Return
+                hotovo = True
+                sledovac.Stop()
+                odpoved(f)
+            End Sub
+        sledovac.Start()
+        Return sledovac
+    End Function
+End Module

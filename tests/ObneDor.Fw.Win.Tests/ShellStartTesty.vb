@@ -33,7 +33,7 @@ Public Class ShellStartTesty
     End Sub
 
     ''' <summary>A second start while one runs (the single-instance mutex) shows no window and logs in nobody.</summary>
-    <Fact(Skip:="Open: a second start while one runs does not return under Xvfb yet")>
+    <Fact>
     Public Sub DruhyStartPocasBehu_NeotvoriOkno()
         Using p As New ShellProstredie(), druhy As New ShellProstredie()
             Dim druhyOkno As bMDIMain = Nothing
