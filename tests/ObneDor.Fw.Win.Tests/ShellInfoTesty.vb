@@ -43,7 +43,7 @@ Public Class ShellInfoTesty
 
     ''' <summary>
     ''' ErrorForm as GlobalError.ShowErrorForm opens it: the message and the function in the description,
-    ''' the error's type in the heading, the report with the stack; OK closes it. A message marked to be
+    ''' the error's type in the heading, the report with the stack, sent on its own to the maker's monitor; OK closes it. A message marked to be
     ''' shown as a warning gets the "Pozor" title and no type.
     ''' </summary>
     <Fact>
@@ -64,6 +64,12 @@ Public Class ShellInfoTesty
                                                 popis = Prvok(Of Control)(okno, "BMemoPopis").Text
                                                 typ = Prvok(Of Control)(okno, "BLabelTyp").Text
                                                 zasobnik = Prvok(Of Control)(okno, "BMemoCallStack").Text
+                                                ' Errors are sent to the maker's monitor on their own (the default) a second after the form shows.
+                                                Dim koniec = Now.AddSeconds(20)
+                                                Do While Not p.Monitor.Hlasenia.Any(Function(h) h.Operacia = "ZapisChybu") AndAlso Now < koniec
+                                                    Application.DoEvents()
+                                                    Threading.Thread.Sleep(50)
+                                                Loop
                                                 Prvok(Of Button)(okno, "BSimpleButtonOK").PerformClick()
                                             End Sub)
                 f.ShowDialog()
@@ -72,6 +78,7 @@ Public Class ShellInfoTesty
             Assert.Equal("skúšobná chyba" & vbCrLf & "Test", popis)
             Assert.Equal(GetType(InvalidOperationException).ToString(), typ)
             Assert.Contains("ErrorForm_UkazeChybuAVarovanie", zasobnik)
+            Assert.Contains(p.Monitor.Hlasenia, Function(h) h.Operacia = "ZapisChybu" AndAlso h.Parametre.Values.Any(Function(v) v.Contains("skúšobná chyba")))
 
             Using f As New ErrorForm(New Exception(GlobalDataError.VlastneErrory.ZobrazPozorNamiestoErrorASchovajStacktrace & "Doklad je uzavretý"), "", p.AppWin)
                 Assert.Equal("Pozor", f.Text)

@@ -2,6 +2,19 @@
 Partial Public NotInheritable Class ShellProstredie
 
     ''' <summary>
+    ''' Logs the default user in as AplikaciaWin.Start does, and brings the user's settings table into the
+    ''' schema as the start's data conversion does (the forms' layout controls read the settings).
+    ''' </summary>
+    Public Sub PrihlasAInicializuj()
+        Assert.True(AppWin.PrihlasenieUzivatela(AppWin, True))
+        Using uow As New UnitOfWorkSun(AppData)
+            ' The data layer of the relative "EcosunDB.db" outlives an earlier test's folder with the schema it saw there.
+            DirectCast(uow.DataLayer, DevExpress.Xpo.BaseDataLayer).ClearStatesCache()
+            uow.UpdateSchema(GetType(tNastaveniaUzivatel))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Starts the logged-in user's heartbeat as AplikaciaWin.Start does after the log-in (the test's
     ''' start sets NoTimers), and waits for its first row: locks count only for users alive by it.
     ''' </summary>
