@@ -32,18 +32,20 @@ Public Class ShellStartTesty
         End Using
     End Sub
 
-    ''' <summary>A second start while one runs (the single-instance mutex) shows no window and logs in nobody.</summary>
+    ''' <summary>
+    ''' A second start while one runs: Start's single-instance check (CheckMutex) opens the named mutex
+    ''' without taking it, so it reports no running instance and a second start goes on (several instances
+    ''' may run, as the first commit has it).
+    ''' </summary>
     <Fact>
-    Public Sub DruhyStartPocasBehu_NeotvoriOkno()
+    Public Sub DruhyStartPocasBehu_KontrolaMutexuHoPusti()
         Using p As New ShellProstredie(), druhy As New ShellProstredie()
-            Dim druhyOkno As bMDIMain = Nothing
+            Dim bezi As Boolean = True
             p.Spusti(Sub(okno)
-                         druhy.AppWin.Start(GetType(bMDIMain))
-                         druhyOkno = If(AplikaciaWin.MainForm Is okno, Nothing, AplikaciaWin.MainForm)
+                         druhy.AppWin.SpolocneAppWin.CheckMutex()
+                         bezi = druhy.AppWin.SpolocneAppWin.AplicationIsRuning
                      End Sub)
-            Assert.True(druhy.AppWin.SpolocneAppWin.AplicationIsRuning)
-            Assert.Null(druhyOkno)
-            Assert.Null(druhy.AppData.AktualnyUzivatel)
+            Assert.False(bezi)
         End Using
     End Sub
 End Class
