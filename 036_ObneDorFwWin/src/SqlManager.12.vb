@@ -313,6 +313,7 @@ Partial Public Class SqlManager
                                   ' The error line counts from the start of the block that ran.
                                   If v.Chyba IsNot Nothing Then v.ChybaRiadok += začiatokRiadku
                                   doc.PoslednySql = sql : doc.ZobrazitVysledok(v)
+                                  Me.PridatHistoriu(sql, If(v.Chyba, "OK"), v.Trvanie.TotalSeconds)
                               End Sub)
         Catch ex As Exception
             Info.Vystraha(ex.Message)
