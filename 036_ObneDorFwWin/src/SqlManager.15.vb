@@ -147,7 +147,7 @@ Partial Public Class SqlManager
             Dim timeout = TimeoutSql()
             Dim limit = LimitRiadkov()
 
-            Await Pracovat(zalozka, Function() zalozka.Session.Vykonat(sql, timeout, limit, zalozka.Rusenie.Token), Sub(ex As Object) zalozka.ZobrazitVysledok(DirectCast(ex, SqlVysledok)))
+            Await Pracovat(zalozka, Function() zalozka.Session.VykonatPlan(sql, timeout, limit, zalozka.Rusenie.Token), Sub(ex As Object) zalozka.ZobrazitVysledok(DirectCast(ex, SqlVysledok)))
 
         Catch ex As Exception
             Info.Vystraha(ex.Message)
