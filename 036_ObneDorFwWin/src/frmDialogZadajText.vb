@@ -17,6 +17,8 @@ Public Class frmDialogZadajText
 
     Public Sub New(ByVal NadpisOkna As String, ByVal Popis As String, ByVal DefaultText As String, ByVal Password As Boolean)
         Me.Text = NadpisOkna
+        ' A prompt has no application object: it takes no module lock.
+        Me.ModulLock = ObneDor.Fw.Base.eAplikaciaTyp.Nedefinovany
         Me.ClientSize = New Size(360, 110)
         Me.StartPosition = FormStartPosition.CenterScreen
         TextZadany.Text = DefaultText
