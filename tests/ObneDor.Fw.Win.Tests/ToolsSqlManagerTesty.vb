@@ -36,4 +36,104 @@ Public Class ToolsSqlManagerTesty
             End Using
         End Using
     End Sub
+
+    ''' <summary>Two people in a table of the environment's database, written through the manager's tab.</summary>
+    Private Const Osoby As String = "CREATE TABLE osoba (id INTEGER PRIMARY KEY, meno TEXT);" & vbLf & "INSERT INTO osoba (meno) VALUES ('Jano'), ('Fero');"
+
+    Private Shared Function Prostredie(p As ShellProstredie) As ShellProstredie
+        Dim sprava As New SpravaDatovehoProstredia(p.AppWin)
+        Assert.True(sprava.AutoStart(True, "", "", False))
+        Assert.True(sprava.NastavDefaultDataLayer(sprava))
+        ' The manager is a window of the running program: a user is logged in.
+        Assert.True(p.AppWin.PrihlasenieUzivatela(p.AppWin, True))
+        Return p
+    End Function
+
+    ''' <summary>The list box's double click, as the user gives it.</summary>
+    Private Shared Sub Dvojklik(c As Control)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' The manager opens with the grid's SQL in a tab; a script run in the tab shows its last result in the
+    ''' tab's grid and is kept in the history, which the manager opened again still lists and opens in a new tab.
+    ''' </summary>
+    <Fact>
+    Public Sub SqlManager_SkriptVZalozke_VysledokAHistoria()
+        Using p = Prostredie(New ShellProstredie())
+            Dim skript = Osoby & vbLf & "SELECT meno FROM osoba ORDER BY id;"
+            Using m As New SqlManagerOkno(p, "SELECT * FROM tUzivatelBase")
+                Assert.Equal("SELECT * FROM tUzivatelBase", m.Editor.Sql)
+                Dim v = m.Spusti(skript)
+                Assert.Null(v.Chyba)
+                Dim grid = m.Dokument.AktualnyGrid()
+                Assert.Equal(2, grid.RowCount)
+                Assert.Equal("Fero", grid.GetRowCellValue(1, "meno"))
+            End Using
+            Using m As New SqlManagerOkno(p)
+                Dim historia = Prvok(Of bListBox)(m.Okno, "Historia")
+                Dim polozka = historia.Items.Cast(Of SqlManager.SqlHistoriaPolozka)().Single()
+                Assert.Equal(skript, polozka.Sql)
+                historia.SelectedItem = polozka
+                Dvojklik(historia)
+                Assert.Equal(skript, m.Editor.Sql)
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>The selected text saved as a snippet is listed under its name and opens in a new tab.</summary>
+    <Fact>
+    Public Sub SqlManager_UryvokUlozenyAVlozeny()
+        Using p = Prostredie(New ShellProstredie())
+            Using m As New SqlManagerOkno(p)
+                m.Editor.Sql = "SELECT 1;" & vbLf & "SELECT COUNT(*) FROM tUzivatelBase;"
+                Dim text = m.Editor.Controls.Find("TextSql", True).OfType(Of RichTextBox)().First()
+                text.Select(10, text.TextLength - 10)
+                Using KedSaOtvori(Of frmDialogZadajText)(Sub(f)
+                                                             f.TextZadany.Text = "pocet"
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+                    m.Klikni("MenuSnippet")
+                End Using
+                Dim uryvky = Prvok(Of bListBox)(m.Okno, "Snippety")
+                Assert.Equal({"pocet"}, uryvky.Items.Cast(Of String)())
+                uryvky.SelectedIndex = 0
+                Dvojklik(uryvky)
+                Assert.Equal("SELECT COUNT(*) FROM tUzivatelBase;", m.Editor.Sql)
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>The plan button shows the engine's query plan of the statement, not its rows.</summary>
+    <Fact>
+    Public Sub SqlManager_PlanDotazu()
+        Using p = Prostredie(New ShellProstredie())
+            Using m As New SqlManagerOkno(p)
+                m.Spusti(Osoby)
+                m.Editor.Sql = "SELECT meno FROM osoba WHERE id = 2"
+                m.Klikni("btnExplain")
+                Dim t = m.Dokument.PoslednyVysledok.Tabulky.Single()
+                Assert.Contains("detail", t.Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName))
+                Assert.Contains("osoba", CStr(t.Rows(0)("detail")))
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>Begin, a delete, Rollback: the tab's transaction is undone and the rows are all there.</summary>
+    <Fact>
+    Public Sub SqlManager_TransakciaVratenaSpat()
+        Using p = Prostredie(New ShellProstredie())
+            Using m As New SqlManagerOkno(p)
+                m.Spusti(Osoby)
+                m.Klikni("btnBegin")
+                Assert.True(m.Dokument.Session.MaTransakciu)
+                Assert.Null(m.Spusti("DELETE FROM osoba;").Chyba)
+                Assert.Equal(0L, CLng(m.Spusti("SELECT COUNT(*) FROM osoba;").Tabulky(0).Rows(0)(0)))
+                DevExpress.XtraEditors.XtraMessageBox.Answer = Function(text, caption, buttons) DialogResult.Yes
+                m.Klikni("btnRollback")
+                Assert.False(m.Dokument.Session.MaTransakciu)
+                Assert.Equal(2L, CLng(m.Spusti("SELECT COUNT(*) FROM osoba;").Tabulky(0).Rows(0)(0)))
+            End Using
+        End Using
+    End Sub
 End Class
