@@ -9,6 +9,8 @@ Public NotInheritable Class SqlManagerOkno
     Implements IDisposable
 
     Public ReadOnly Okno As SqlManager
+    ''' <summary>The texts of the message boxes shown; each is answered Yes (or OK) as the user would.</summary>
+    Public ReadOnly Hlasky As New List(Of String)
     Private ReadOnly povodnyKontext As SynchronizationContext
     Private ReadOnly povodnyMod As Boolean
     Private ReadOnly povodneData As String
@@ -21,6 +23,10 @@ Public NotInheritable Class SqlManagerOkno
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(p.Adresar, "data"))
         Systemove.VyvojarskyMod = True
+        DevExpress.XtraEditors.XtraMessageBox.Answer = Function(text, caption, buttons)
+                                                           Hlasky.Add(text)
+                                                           Return If(buttons = MessageBoxButtons.OK, DialogResult.OK, DialogResult.Yes)
+                                                       End Function
         Okno = New SqlManager(p.AppWin) With {.SqlNaOtvorenie = sql}
         Okno.Show()
         ' Loaded: the object tree lists the database's tables.
@@ -66,6 +72,13 @@ Public NotInheritable Class SqlManagerOkno
         Cakaj(Function() Not Dokument.Bezi)
     End Sub
 
+    ''' <summary>Refreshes the object tree (Data, Refresh explorer) and waits until it is loaded.</summary>
+    Public Sub ObnovExplorer()
+        Dim stav = Prvok(Of StatusStrip)(Okno, "Stav").Items("PopisStavu")
+        Klikni("MenuObnovit")
+        Cakaj(Function() Not stav.Text.StartsWith("Načítavam"))
+    End Sub
+
     ''' <summary>Types the SQL into the tab's editor and runs the whole script (F5).</summary>
     Public Function Spusti(sql As String) As SqlManager.SqlVysledok
         Editor.Sql = sql
@@ -98,7 +111,6 @@ Public NotInheritable Class SqlManagerOkno
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        DevExpress.XtraEditors.XtraMessageBox.Answer = Function(text, caption, buttons) If(buttons = MessageBoxButtons.OK, DialogResult.OK, DialogResult.Yes)
         Try
             If Not Okno.IsDisposed Then
                 Okno.Close()

@@ -129,10 +129,68 @@ Public Class ToolsSqlManagerTesty
                 Assert.True(m.Dokument.Session.MaTransakciu)
                 Assert.Null(m.Spusti("DELETE FROM osoba;").Chyba)
                 Assert.Equal(0L, CLng(m.Spusti("SELECT COUNT(*) FROM osoba;").Tabulky(0).Rows(0)(0)))
-                DevExpress.XtraEditors.XtraMessageBox.Answer = Function(text, caption, buttons) DialogResult.Yes
                 m.Klikni("btnRollback")
                 Assert.False(m.Dokument.Session.MaTransakciu)
                 Assert.Equal(2L, CLng(m.Spusti("SELECT COUNT(*) FROM osoba;").Tabulky(0).Rows(0)(0)))
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>The object tree's node of a table.</summary>
+    Private Shared Function UzolTabulky(m As SqlManagerOkno, nazov As String) As TreeNode
+        Return m.Strom.Nodes.Cast(Of TreeNode)().Where(Function(n) n.Text = "TABLE").SelectMany(Function(n) n.Nodes.Cast(Of TreeNode)()).FirstOrDefault(Function(n) n.Text = nazov)
+    End Function
+
+    ''' <summary>
+    ''' The object tree lists the tables (the environment's and one made in the tab); the table opened from it is
+    ''' shown for editing, a CSV file imported into it adds its rows, and "Apply" writes them to the database.
+    ''' </summary>
+    <Fact>
+    Public Sub SqlManager_StromObjektov_CsvImportDoTabulky()
+        Using p = Prostredie(New ShellProstredie())
+            Dim csv = Path.Combine(p.Adresar, "osoby.csv")
+            File.WriteAllText(csv, "id;meno" & vbLf & "3;Ivan" & vbLf & "4;Mara" & vbLf)
+            Using m As New SqlManagerOkno(p)
+                m.Spusti(Osoby)
+                m.ObnovExplorer()
+                Assert.NotNull(UzolTabulky(m, "tUzivatelBase"))
+                m.Strom.SelectedNode = UzolTabulky(m, "osoba")
+                m.Klikni("MenuPrezerat")
+                Assert.Empty(m.Hlasky)
+                Assert.Equal({"Jano", "Fero"}, m.Dokument.DataEdit.Tabulka.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("meno"))))
+
+                Dim subor = SqlManagerOkno.KedSaPytaSubor(csv)
+                Dim oddelovac = KedSaOtvori(Of frmDialogZadajText)(Sub(f) f.cmdOK.PerformClick())
+                Dim mapovanie = KedSaOtvori(Of SqlManager.SqlCsvImport)(Sub(f) Prvok(Of Button)(f, "btnOk").PerformClick())
+                m.Klikni("MenuImport")
+                m.Cakaj(Function() m.Dokument.DataEdit.Tabulka.Rows.Count = 4)
+                subor.Dispose() : oddelovac.Dispose() : mapovanie.Dispose()
+                m.Klikni("MenuPouzit")
+                Assert.Equal({"Jano", "Fero", "Ivan", "Mara"}, m.Spusti("SELECT meno FROM osoba ORDER BY id;").Tabulky(0).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>The backup of the SQLite database is written to the file chosen: a database holding the tables and their rows.</summary>
+    <Fact>
+    Public Sub SqlManager_ZalohaZapiseTabulky()
+        Using p = Prostredie(New ShellProstredie())
+            Dim subor = Path.Combine(p.Adresar, "zaloha.sqlite")
+            Using m As New SqlManagerOkno(p)
+                m.Spusti(Osoby)
+                Using SqlManagerOkno.KedSaPytaSubor(subor)
+                    m.Klikni("MenuZaloha")
+                    m.Cakaj(Function() m.Editor.Sql.Contains(subor))
+                End Using
+            End Using
+            Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & subor)
+                c.Open()
+                Using cmd = c.CreateCommand()
+                    cmd.CommandText = "SELECT group_concat(meno) FROM osoba"
+                    Assert.Equal("Jano,Fero", CStr(cmd.ExecuteScalar()))
+                    cmd.CommandText = "SELECT COUNT(*) FROM tUzivatelBase"
+                    Assert.True(CLng(cmd.ExecuteScalar()) >= 1)
+                End Using
             End Using
         End Using
     End Sub
