@@ -194,4 +194,51 @@ Public Class ToolsSqlManagerTesty
             End Using
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The SQL monitor opened from the main window's System menu lists the SQL the data layer runs while it is
+    ''' open: records read through a unit of work show as their SELECT.
+    ''' </summary>
+    <Fact>
+    Public Sub SqlMonitor_ZobraziDotazDatovejVrstvy()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno)
+                         okno.BarManagerMdi.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = "BarButtonItemSQLMonitor").PerformClick()
+                         Using monitor = DirectCast(okno.lListenForm, SQLMonitorForm)
+                             Application.DoEvents()
+                             Using uow As New UnitOfWorkSun(p.AppData)
+                                 Assert.NotNull(uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", "Administrátor")))
+                             End Using
+                             Application.DoEvents()
+                             Dim zoznam = DirectCast(Prvok(Of DevExpress.XtraGrid.GridControl)(monitor, "GridControlSql").DataSource, DataTable)
+                             Assert.Contains(zoznam.Rows.Cast(Of DataRow)(), Function(r) CStr(r("Sql")).StartsWith("SELECT", StringComparison.OrdinalIgnoreCase) AndAlso CStr(r("Sql")).Contains("tUzivatel"))
+                             monitor.Close()
+                         End Using
+                     End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A trace of the data layer's SQL analysed: each executed statement is a row, closed by its result line
+    ''' with the time it took and the rows it returned.
+    ''' </summary>
+    <Fact>
+    Public Sub AnalyzaSql_PrikazyStopy()
+        Using p = Prostredie(New ShellProstredie())
+            Dim stopa = "14.12.2026 10:00:00.000" & vbTab & "Executing sql 'select N0.""Oid"" from ""tUzivatelBase"" N0' with parameters {}" & vbLf &
+                        "14.12.2026 10:00:00.250" & vbTab & "Result: rowcount = 3, total = 120" & vbLf &
+                        "14.12.2026 10:00:01.000" & vbTab & "Executing sql 'update ""tZamok"" set ""PocetInstancii""=?p0' with parameters {2}" & vbLf &
+                        "14.12.2026 10:00:01.100" & vbTab & "Result: rowcount = 1" & vbLf
+            Using okno As New AnalyzaSql(p.AppWin, New MemoryStream(Text.Encoding.UTF8.GetBytes(stopa)))
+                okno.Show()
+                Application.DoEvents()
+                Dim panel = Prvok(Of uPanelGridAnalyzaSql)(okno, "UPanelGridAnalyzaSql1")
+                Dim prikazy = DirectCast(panel.GridControl.DataSource, List(Of tAnalyzaSql))
+                Assert.Equal({3, 1}, prikazy.Select(Function(x) x.RowCount))
+                Assert.Equal(0.25, prikazy(0).TrvanieSek, 3)
+                Assert.StartsWith("update ""tZamok""", prikazy(1).ExecuteSql)
+                okno.Close()
+            End Using
+        End Using
+    End Sub
 End Class
