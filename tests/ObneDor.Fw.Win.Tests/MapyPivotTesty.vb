@@ -62,4 +62,27 @@ Public Class MapyPivotTesty
             End Using
         End Using
     End Sub
+
+    ''' <summary>The OSM map panel: a place searched by name is listed and shown as a pin; an address looked up gives its point.</summary>
+    <Fact>
+    Public Sub MapaOSM_VyhladanieALokalita()
+        Using sluzba As New MapServices.MapServiceHost()
+            sluzba.Places.Add(New MapServices.Place With {.Name = "Banská Bystrica, Slovensko", .Lat = 48.7363, .Lon = 19.1462, .City = "Banská Bystrica"})
+            sluzba.Places.Add(New MapServices.Place With {.Name = "Nitra, Slovensko", .Lat = 48.3069, .Lon = 18.0864, .City = "Nitra"})
+            DevExpress.XtraMap.MapServiceSettings.BaseAddress = sluzba.Address
+            Using okno As New Form With {.Width = 900, .Height = 600}
+                Dim panel As New uPanelMapaOSM With {.Dock = DockStyle.Fill}
+                okno.Controls.Add(panel)
+                okno.Show()
+                panel.InitAsForm()
+                Dim najdene As List(Of DevExpress.XtraMap.LocationInformation) = Nothing
+                AddHandler panel.VyhladatHotovo, Sub(polohy) najdene = polohy
+                panel.Vyhladat("Bystrica")
+                Assert.Equal("Banská Bystrica, Slovensko", najdene.Single().DisplayName)
+                Dim pin = panel.PushPinZoznamVsetky.Single()
+                Assert.Equal(19.1462, DirectCast(pin.Location, DevExpress.XtraMap.GeoPoint).Longitude, 4)
+                Assert.Equal(48.3069, panel.VratLokalitu("Nitra").Location.Latitude, 4)
+            End Using
+        End Using
+    End Sub
 End Class

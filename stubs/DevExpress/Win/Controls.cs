@@ -283,7 +283,8 @@ namespace DevExpress.XtraEditors.Controls
         public CheckedListBoxItem(object value, string description, CheckState state) : base(value) { Description = description; CheckState = state; }
         public CheckedListBoxItem(object value, string description, CheckState state, bool enabled) : base(value) { Description = description; CheckState = state; Enabled = enabled; }
         public CheckedListBoxItem(object value, bool isChecked, bool enabled) : base(value) { CheckState = isChecked ? CheckState.Checked : CheckState.Unchecked; Enabled = enabled; }
-        public CheckState CheckState { get; set; }
+        public CheckState CheckState { get => checkState; set { if (checkState == value) return; checkState = value; CheckStateSet?.Invoke(this, EventArgs.Empty); } }
+        CheckState checkState; internal event EventHandler CheckStateSet;
         public bool Enabled { get; set; } = true;
     }
     public partial class ListBoxItemCollection : CollectionBase, IEnumerable<object>

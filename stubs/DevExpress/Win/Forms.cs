@@ -293,7 +293,7 @@ namespace DevExpress.XtraEditors
     /// <summary>A checked list: a ListBox whose items carry a check state, drawn with a check box.</summary>
     public partial class CheckedListBoxControl : BaseListBoxControl
     {
-        public CheckedListBoxControl() { DrawMode = DrawMode.OwnerDrawFixed; ItemHeight = 18; }
+        public CheckedListBoxControl() { DrawMode = DrawMode.OwnerDrawFixed; ItemHeight = 18; ((CheckedListBoxItemCollectionHost)Items).Owner = this; }
         public new CheckedListBoxItemCollection Items { get; } = new CheckedListBoxItemCollectionHost();
         public bool CheckOnClick { get; set; }
         public event Controls.ItemCheckEventHandler ItemCheck;
@@ -309,7 +309,7 @@ namespace DevExpress.XtraEditors
             if (index < 0 || index >= Items.Count) return;
             var old = Items[index].CheckState; if (old == state) return;
             var c = new ItemCheckingEventArgs(index, state, old); ItemChecking?.Invoke(this, c); if (c.Cancel) return;
-            Items[index].CheckState = c.NewValue; Invalidate(); ItemCheck?.Invoke(this, new Controls.ItemCheckEventArgs(index, c.NewValue));
+            stavNastavujem = true; Items[index].CheckState = c.NewValue; stavNastavujem = false; Invalidate(); ItemCheck?.Invoke(this, new Controls.ItemCheckEventArgs(index, c.NewValue));
         }
         public void SetItemChecked(int index, bool value) => SetItemCheckState(index, value ? CheckState.Checked : CheckState.Unchecked);
         public void CheckAll() { for (int i = 0; i < Items.Count; i++) SetItemChecked(i, true); }
@@ -335,6 +335,7 @@ namespace DevExpress.XtraEditors
         {
             public CheckedListBoxControl Owner;
             public CheckedListBoxItemCollectionHost() { CollectionChanged += (s, e) => Owner?.ItemsChanged(); }
+            protected override void OnInsertComplete(int index, object value) { base.OnInsertComplete(index, value); if (value is CheckedListBoxItem i) i.CheckStateSet += (s, e) => Owner?.ItemCheckStateSet((CheckedListBoxItem)s); }
         }
     }
     public partial class CheckedIndexCollection : List<int> { }
