@@ -241,4 +241,40 @@ Public Class ToolsSqlManagerTesty
             End Using
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The editor: F9 runs only the statement under the caret; keywords formatted, lines commented out, a word
+    ''' replaced everywhere through the find bar, undone and redone.
+    ''' </summary>
+    <Fact>
+    Public Sub SqlManager_Editor_PrikazPodKurzoromAUpravy()
+        Using p = Prostredie(New ShellProstredie())
+            Using m As New SqlManagerOkno(p)
+                Dim text = m.Editor.Controls.Find("TextSql", True).OfType(Of RichTextBox)().First()
+                m.Editor.Sql = "SELECT 1 AS prvy;" & vbLf & "SELECT 2 AS druhy;"
+                text.Select(text.TextLength - 3, 0)
+                m.Klikni("btnRun")
+                Assert.Equal("druhy", m.Dokument.PoslednyVysledok.Tabulky.Single().Columns(0).ColumnName)
+
+                m.Editor.Sql = "select meno from osoba where meno = 'select'"
+                m.Klikni("MenuFormat")
+                Assert.Equal("SELECT meno FROM osoba WHERE meno = 'select'", m.Editor.Sql)
+                text.Select(0, 0)
+                m.Klikni("MenuKomentar")
+                Assert.Equal("-- SELECT meno FROM osoba WHERE meno = 'select'", m.Editor.Sql)
+
+                m.Klikni("MenuHladat")
+                Dim hladanie = m.Editor.Controls.Find("Hladanie", True).OfType(Of ToolStrip)().First()
+                hladanie.Items("NajstText").Text = "MENO"
+                hladanie.Items("NahraditText").Text = "priezvisko"
+                hladanie.Items("NahraditVsetko").PerformClick()
+                Assert.Equal("-- SELECT priezvisko FROM osoba WHERE priezvisko = 'select'", m.Editor.Sql)
+                ' Edits less than a second apart are one step: undo gives the text as it was set, redo the result.
+                m.Editor.VratitUpravu(False)
+                Assert.Equal("select meno from osoba where meno = 'select'", m.Editor.Sql)
+                m.Editor.VratitUpravu(True)
+                Assert.Equal("-- SELECT priezvisko FROM osoba WHERE priezvisko = 'select'", m.Editor.Sql)
+            End Using
+        End Using
+    End Sub
 End Class
