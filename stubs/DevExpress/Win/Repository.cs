@@ -100,7 +100,7 @@ namespace DevExpress.XtraEditors.Repository
             ReadOnly = item.ReadOnly; NullText = item.NullText; Tag = item.Tag; AutoHeight = item.AutoHeight; BorderStyle = item.BorderStyle;
             Appearance.Assign(item.Appearance); AppearanceDisabled.Assign(item.AppearanceDisabled); AppearanceFocused.Assign(item.AppearanceFocused); AppearanceReadOnly.Assign(item.AppearanceReadOnly);
             DisplayFormat.Assign(item.DisplayFormat); EditFormat.Assign(item.EditFormat);
-            EditValueChanged += (s, e) => item.EditValueChanged?.Invoke(s, e);
+            EditValueChanged += (s, e) => { if (!syncFromBar) item.EditValueChanged?.Invoke(s, e); };
         }
         public virtual RepositoryItem Clone() { var r = (RepositoryItem)Activator.CreateInstance(GetType()); r.Assign(this); return r; }
         public virtual BaseEdit CreateEditor() => new TextEdit();
@@ -112,6 +112,8 @@ namespace DevExpress.XtraEditors.Repository
             if (CustomDisplayText != null) { var e = new CustomDisplayTextEventArgs(editValue, text); CustomDisplayText(this, e); text = e.DisplayText; }
             return text;
         }
+        /// <summary>Set while a bar item pushes a value set in code to its shown editors: the repository item's own handlers see only the user's edits.</summary>
+        [ThreadStatic] internal static bool syncFromBar;
         internal void RaiseEditValueChanged(object sender, EventArgs e) => EditValueChanged?.Invoke(sender, e);
         internal void RaiseEditValueChanging(object sender, ChangingEventArgs e) => EditValueChanging?.Invoke(sender, e);
         internal object RaiseParseEditValue(object sender, object value)
