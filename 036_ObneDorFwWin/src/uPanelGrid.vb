@@ -294,7 +294,7 @@ Partial Public Class uPanelGrid
     ''' A Tuple cannot be changed after creation, so altering either value means assigning a new
     ''' tuple. The field starts as Nothing, so Item1 and Item2 can only be read after a null check.
     ''' </summary>
-    Public NedavajTypObjektuDoNazvuDCSuboru As Tuple(Of Boolean, String)
+    Public NedavajTypObjektuDoNazvuDCSuboru As Tuple(Of Boolean, String) = Tuple.Create(False, String.Empty)
     Public NerobSelectedRow As Boolean
     Private UzBolVymazCommit As Boolean
     Public NechcemEditEnter As Boolean
