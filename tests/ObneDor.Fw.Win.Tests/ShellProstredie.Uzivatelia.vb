@@ -1,0 +1,63 @@
+''' <summary>Test helpers for users, groups and rights: the System menu's windows as the program registers them.</summary>
+Partial Public NotInheritable Class ShellProstredie
+
+    Private Shared ReadOnly systemoveOkna As String() = {"BarSYSTEMSystemUzivatelia", "BarSYSTEMSystemSkupiny", "BarButtonItemWebIDX"}
+
+    ''' <summary>Registers the System menu's users, groups and external access windows in bMDIMain.Okna as the program's main window does on its start.</summary>
+    Public Sub RegistrujSystemoveOkna()
+        OdregistrujSystemoveOkna()
+        bMDIMain.Okna.Add("BarSYSTEMSystemUzivatelia", New bMDIMain.Okno(GetType(GridUzivatel), "Používatelia", Nothing, "-", Nothing, Nothing, Nothing))
+        bMDIMain.Okna.Add("BarSYSTEMSystemSkupiny", New bMDIMain.Okno(GetType(GridUzivatelSkupina), "Skupiny používateľov", Nothing, "-", Nothing, Nothing, Nothing))
+        bMDIMain.Okna.Add("BarButtonItemWebIDX", New bMDIMain.Okno(GetType(GridExternyPristup), "Externé prístupy", Nothing, "ESW", Nothing, Nothing, Nothing))
+    End Sub
+
+    Public Sub OdregistrujSystemoveOkna()
+        For Each k In systemoveOkna
+            If bMDIMain.Okna.ContainsKey(k) Then bMDIMain.Okna.Remove(k)
+        Next
+    End Sub
+
+    ''' <summary>An item of the main window's System menu by its designer name.</summary>
+    Public Function PolozkaSystemu(okno As bMDIMain, meno As String) As DevExpress.XtraBars.BarItem
+        Return okno.BarSYSTEMSystem.ItemLinks.Cast(Of DevExpress.XtraBars.BarItemLink)().Select(Function(l) l.Item).First(Function(i) i.Name = meno)
+    End Function
+
+    ''' <summary>The form of type T that the main window shows in one of its tabs (its control realized).</summary>
+    Public Function OtvoreneOkno(Of T As Form)(okno As bMDIMain) As T
+        For i = 1 To 20
+            Application.DoEvents()
+            For Each d In okno.TabbedViewMain.Documents
+                If TypeOf d.Form Is T Then Return DirectCast(d.Form, T)
+                If TypeOf d.Control Is T Then Return DirectCast(d.Control, T)
+            Next
+            Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+            If f IsNot Nothing Then Return f
+            Threading.Thread.Sleep(50)
+        Next
+        Return Nothing
+    End Function
+End Class
+
+Partial Public NotInheritable Class ShellProstredie
+    ''' <summary>
+    ''' The data initialisation a product runs on the logged-in environment: the framework's persistent classes
+    ''' registered in the data dictionary (as a product's dictionary holds them), a requested conversion (schema,
+    ''' code lists, the rights catalogue), then the users' and groups' rights as a product's conversion fills them
+    ''' after its data (its NaplnenieDatPoPoradi ends with PoNaplnenieDatPoPoradi; the framework's own does not),
+    ''' and the logged-in user's rights read again.
+    ''' </summary>
+    Public Sub NaplnOpravnenia()
+        For Each t In GetType(tUzivatel).Assembly.GetTypes()
+            If t.IsClass AndAlso Not t.IsAbstract AndAlso Not t.IsGenericTypeDefinition AndAlso GetType(DevExpress.Xpo.PersistentBase).IsAssignableFrom(t) _
+               AndAlso Not t.IsDefined(GetType(NonPersistentAttribute), False) Then
+                AppData.DictionarySun.GetClassInfo(t)
+            End If
+        Next
+        AppData.SpolocneAppData.VyziadanaKonverzia = eKonverzne.Konverzia
+        AppWin.InicializujData(EcoSpustit.Startovacieparametre, False)
+        AppData.SpolocneAppData.VyziadanaKonverzia = eKonverzne.Ziadna
+        Dim k As New Konverzie(AppData, EcoSpustit.LenNaplnanieOpravneni)
+        k.PoNaplnenieDatPoPoradi(True)
+        AppData.NacitajOpravnenieAktualnehoUzivatela(True)
+    End Sub
+End Class
