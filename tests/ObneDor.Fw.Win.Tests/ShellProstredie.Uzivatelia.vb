@@ -61,3 +61,42 @@ Partial Public NotInheritable Class ShellProstredie
         AppData.NacitajOpravnenieAktualnehoUzivatela(True)
     End Sub
 End Class
+
+Partial Public NotInheritable Class ShellProstredie
+    ''' <summary>Opens a System menu window the way the program does (its bar item) and returns its form once shown.</summary>
+    Public Function OtvorZMenu(Of T As Form)(okno As bMDIMain, polozka As String) As T
+        PolozkaSystemu(okno, polozka).PerformClick()
+        Dim f = OtvoreneOkno(Of T)(okno)
+        Assert.NotNull(f)
+        Return f
+    End Function
+
+    ''' <summary>Runs akcia (a click that opens a form of type T, modal or not), answers the form with odpoved, and
+    ''' pumps messages until the answer has run.</summary>
+    Public Sub ObsluzFormu(Of T As Form)(akcia As Action, odpoved As Action(Of T))
+        Dim hotovo As Boolean = False
+        Dim chyba As Exception = Nothing
+        Using KedSaOtvori(Of T)(Sub(f)
+                                    Try
+                                        odpoved(f)
+                                    Catch ex As Exception
+                                        chyba = ex
+                                    End Try
+                                    hotovo = True
+                                End Sub)
+            akcia()
+            For i = 1 To 100
+                If hotovo Then Exit For
+                Application.DoEvents()
+                Threading.Thread.Sleep(30)
+            Next
+        End Using
+        If chyba IsNot Nothing Then Throw New Exception("Answering " & GetType(T).Name & " failed", chyba)
+        Assert.True(hotovo, GetType(T).Name & " was not shown")
+    End Sub
+
+    ''' <summary>A bar item of a grid panel by its designer name.</summary>
+    Public Function TlacidloPanela(panel As uPanelGrid, meno As String) As DevExpress.XtraBars.BarItem
+        Return panel.BarManagerGrid.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = meno)
+    End Function
+End Class
