@@ -16,7 +16,22 @@ Public Class Opravnenie
         {"ImportNastaveni", "Import nastavení"},
         {"IgnorovatOpravnenia", "Ignorovať oprávnenia na záznamy"},
         {"SpravaTabuliek", "Správa tabuliek"},
-        {"WebIdentifikacia", "Prihlásenie cez web"}}
+        {"WebIdentifikacia", "Prihlásenie cez web"},
+        {"NastavitOpravnenia", "Nastavenie oprávnení k funkciám"},
+        {"NastavitOpravneniaZaznamu", "Nastavenie oprávnení k agendám"},
+        {"SpravaPouzivatelov", "Správa používateľov"},
+        {"ZmenaHesla", "Zmena vlastného hesla"},
+        {"ZmenaZastupovania", "Zmena zastupujúceho"},
+        {"PovolitAutoPrihlasenie", "Automatické prihlásenie"},
+        {"SystemSpecialneFunkcie", "Špeciálne funkcie"},
+        {"SystemDatabazoveFunkcie", "Databázové funkcie"},
+        {"HistoriaZmienZaznamu", "História zmien záznamu"},
+        {"ZmenaVlastnikaZaznamu", "Zmena vlastníka záznamu"},
+        {"PovolitHromadnuZmenu", "Hromadná zmena"},
+        {"PovolitOpravuSpolocnychPohladov", "Oprava spoločných pohľadov"},
+        {"ExportDoExcelu", "Export do Excelu"},
+        {"Zalohovanie", "Zálohovanie"},
+        {"VolbaDalsie", "Ďalšie voľby"}}
 
     ''' <summary> Creates the framework's rights types that are missing. </summary>
     Public Shared Sub VytvorCiselnikZakladnychOpravneni(lAplikaciaData As AplikaciaData)
@@ -62,14 +77,17 @@ Public Class Opravnenie
 
     ''' <summary>
     ''' Gives the user or group one right per rights type and one agenda right per agenda type where
-    ''' it has none yet. A group starts with the type's default access, a user with ePristup.Skupina.
+    ''' it has none yet. A group starts with the type's default access (the administrators' group with every right
+    ''' allowed but IgnorovatOpravnenia), a user with ePristup.Skupina.
     ''' </summary>
     Public Shared Sub InicializujOpravnenia(lUzivatel As tUzivatelBase, uow As UnitOfWorkSun, lTypy As XPCollection(Of tOpravnenieTyp), lAgendaTypy As XPCollection(Of tOpravnenieAgendaTyp), lLenNaplnanie As Boolean)
         Dim jeSkupina As Boolean = TypeOf lUzivatel Is tUzivatelSkupina
         Dim maTypy As New HashSet(Of Guid)(lUzivatel.Opravnenia.Cast(Of tOpravnenie).Where(Function(o) o.Typ IsNot Nothing).Select(Function(o) o.Typ.Oid))
         For Each typ As tOpravnenieTyp In lTypy
             If maTypy.Contains(typ.Oid) Then Continue For
-            lUzivatel.Opravnenia.Add(New tOpravnenie(uow) With {.Typ = typ, .Pristup = If(jeSkupina, typ.Pristup, ePristup.Skupina)})
+            Dim pristup As ePristup = If(jeSkupina, typ.Pristup, ePristup.Skupina)
+            If jeSkupina AndAlso lUzivatel.TypUzivatel = eTypUzivatel.AdminSkupina AndAlso typ.Id <> "IgnorovatOpravnenia" Then pristup = ePristup.Povolené
+            lUzivatel.Opravnenia.Add(New tOpravnenie(uow) With {.Typ = typ, .Pristup = pristup})
         Next
         Dim maAgendy As New HashSet(Of Guid)(lUzivatel.OpravneniaAgenda.Cast(Of tOpravnenieAgenda).Where(Function(o) o.Typ IsNot Nothing).Select(Function(o) o.Typ.Oid))
         For Each typ As tOpravnenieAgendaTyp In lAgendaTypy
