@@ -114,7 +114,7 @@ Partial Public Class uPanelGrid
     Public SplitContainerControl1 As DevExpress.XtraEditors.SplitContainerControl
     Public SplitterPosition As Integer
     Public GridColumnVersion As String
-    Public ToolbarVyberPrvky As List(Of ToolbarHelper)
+    Public ToolbarVyberPrvky As New List(Of ToolbarHelper)
     Public PrvyKratNacitavamRozlozenie As Boolean
     Public XmlNastavenieFileName As String
     Public VybranyObject As XPObjectObneDor
