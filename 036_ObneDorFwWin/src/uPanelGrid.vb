@@ -292,9 +292,9 @@ Partial Public Class uPanelGrid
     Public ZablokujRightClickMenuNaHlavicke As Boolean
     ''' <summary>
     ''' A Tuple cannot be changed after creation, so altering either value means assigning a new
-    ''' tuple. The field starts as Nothing, so Item1 and Item2 can only be read after a null check.
+    ''' tuple. The field starts as (False, ""): the type name goes into the column file's name.
     ''' </summary>
-    Public NedavajTypObjektuDoNazvuDCSuboru As Tuple(Of Boolean, String)
+    Public NedavajTypObjektuDoNazvuDCSuboru As Tuple(Of Boolean, String) = Tuple.Create(False, "")
     Public NerobSelectedRow As Boolean
     Private UzBolVymazCommit As Boolean
     Public NechcemEditEnter As Boolean
