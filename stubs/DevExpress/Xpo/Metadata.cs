@@ -386,7 +386,7 @@ namespace DevExpress.Xpo.Metadata
             bool explicitPersistent = m.HasAttribute(typeof(PersistentAttribute));
             bool nonPersistent = m.HasAttribute(typeof(NonPersistentAttribute));
             bool isPublic = p != null ? p.GetGetMethod(false) != null : f.IsPublic;
-            if (m.IsCollection) { if (!m.HasAttribute(typeof(AssociationAttribute))) return null; m.IsPersistent = false; return m; }
+            if (m.IsCollection) { if (!m.HasAttribute(typeof(AssociationAttribute))) return isPublic ? NonPersistentMember(m) : null; m.IsPersistent = false; return m; }
             if (m.IsAliased) { m.IsPersistent = false; return m; }
             if (!IsStorable(m.StorageType, owner.Dictionary)) return explicitPersistent && m.Converter != null ? m : (isPublic ? NonPersistentMember(m) : null);
             if (nonPersistent) { m.IsPersistent = false; return isPublic ? m : null; }
