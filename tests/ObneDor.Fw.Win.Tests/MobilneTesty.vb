@@ -14,7 +14,7 @@ Public Class MobilneTesty
     <Fact>
     Public Sub GridMobilneAlikacie_ZobraziAplikaciuASJejZariadenie()
         Using p As New ShellProstredie()
-            p.PrihlasSTabulkami(GetType(tMobilnaAplikacia), GetType(tMobilneZariadenia), GetType(tMobilneZariadeniaOperacie))
+            p.PrihlasSTabulkami(GetType(tMobilnaAplikacia), GetType(tMobilneZariadenia), GetType(tMobilneZariadeniaOperacie), GetType(tZoznamStlpcov), GetType(tStlpec))
             Registruj(p)
             Dim aplikacie As New List(Of String), zariadenia As New List(Of String)
             Using KedSaOtvori(Of GridMobilneAlikacie)(

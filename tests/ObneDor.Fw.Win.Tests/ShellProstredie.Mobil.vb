@@ -1,17 +1,20 @@
 Partial Public NotInheritable Class ShellProstredie
 
-    ''' <summary>What AplikaciaWin.Start does before its main window (log in the default user, data initialisation,
-    ''' the user's rights); then the tables of the given classes are made as the data's first install makes its
-    ''' base tables (a layer opened with DatabaseAndSchema, UpdateSchema per class).</summary>
+    ''' <summary>What AplikaciaWin.Start does before its main window: log in the default user of a fresh SQLite
+    ''' environment, the data initialisation run as a requested conversion (schema of the classes in the data
+    ''' dictionary - the given ones are registered there first -, code lists, rights), the user's rights read.</summary>
     Public Sub PrihlasSTabulkami(ParamArray tabulky As Type())
         Assert.True(AppWin.PrihlasenieUzivatela(AppWin, True))
+        For Each t In tabulky
+            AppData.DictionarySun.GetClassInfo(t)
+        Next
+        AppData.SpolocneAppData.VyziadanaKonverzia = eKonverzne.Konverzia
         AppWin.InicializujData(EcoSpustit.Startovacieparametre, False)
-        AppData.NacitajOpravnenieAktualnehoUzivatela(False)
-        AppData.NastavDefaultDataLayerSun(AppData.SpolocneAppData.ConnectStringSun, DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)
-        Using uow As New UnitOfWorkSun(AppData)
-            For Each t In tabulky
-                uow.UpdateSchema(t)
-            Next
+        AppData.SpolocneAppData.VyziadanaKonverzia = eKonverzne.Ziadna
+        Using k As New Konverzie(AppData, EcoSpustit.LenNaplnanieOpravneni)
+            k.PoNaplnenieDatPoPoradi(True)
         End Using
+        AppData.NacitajOpravnenieAktualnehoUzivatela(False)
+        AppData.AktualnyUzivatel.NacitajAktualneOpravnenia()
     End Sub
 End Class
