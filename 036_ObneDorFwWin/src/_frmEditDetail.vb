@@ -349,6 +349,8 @@ Public Class _frmEditDetail
         ctrl.DataBindings.Clear()
         Dim b As New Binding(vlastnostCtrl, obj, clen, True, DataSourceUpdateMode.OnPropertyChanged)
         b.NullValue = Nothing
+        ' An empty value comes back from the editor as DBNull (Mono formats Nothing so): the object takes Nothing.
+        AddHandler b.Parse, Sub(s, e) If TypeOf e.Value Is DBNull Then e.Value = Nothing
         ctrl.DataBindings.Add(b)
         If _readOnly AndAlso TypeOf ctrl Is BaseEdit Then CType(ctrl, BaseEdit).Properties.ReadOnly = True
     End Sub
