@@ -1,6 +1,8 @@
 ''' <summary>Mobile applications (issue 5): the apps and devices the mobile service registered, their list and edit forms, the push message.</summary>
 Public Class MobilneTesty
 
+    Private Shared ReadOnly TabulkyMobil As Type() = {GetType(tMobilnaAplikacia), GetType(tMobilneZariadenia), GetType(tMobilneZariadeniaOperacie), GetType(tZoznamStlpcov), GetType(tStlpec)}
+
     ''' <summary>An app with a device, as the mobile service registers them.</summary>
     Private Shared Function Registruj(p As ShellProstredie) As tMobilneZariadenia
         Dim uow As New UnitOfWorkSun(p.AppData)
@@ -14,7 +16,7 @@ Public Class MobilneTesty
     <Fact>
     Public Sub GridMobilneAlikacie_ZobraziAplikaciuASJejZariadenie()
         Using p As New ShellProstredie()
-            p.PrihlasSTabulkami(GetType(tMobilnaAplikacia), GetType(tMobilneZariadenia), GetType(tMobilneZariadeniaOperacie), GetType(tZoznamStlpcov), GetType(tStlpec))
+            p.PrihlasSTabulkami(TabulkyMobil)
             Registruj(p)
             Dim aplikacie As New List(Of String), zariadenia As New List(Of String)
             Using KedSaOtvori(Of GridMobilneAlikacie)(
@@ -32,6 +34,54 @@ Public Class MobilneTesty
             End Using
             Assert.Equal({"mPro"}, aplikacie)
             Assert.Equal({"350000000000001"}, zariadenia)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The app's form (opened as the mobile settings page opens it, with the global settings): the modules page
+    ''' shows only for a modular app; the paths page starts from the global addresses when the app has none; a LAN
+    ''' address typed without scheme and with a trailing slash is corrected, a malformed web address is named in the
+    ''' warning, and saving stores the addresses.
+    ''' </summary>
+    <Fact>
+    Public Sub EditMobilnaAplikaciaN_CestyOpraviOveriAUlozi()
+        Using p As New ShellProstredie()
+            p.PrihlasSTabulkami(TabulkyMobil)
+            Dim zar = Registruj(p)
+            Dim glob = p.AppData.NastaveniaFw.Global
+            glob.ServerWebAddress = "http://global.example"
+            glob.WcfAddress = "/srv/EcoSunWcf"
+            Dim modulyVidno As Boolean = True, webZGlobalu As String = Nothing, lan As String = Nothing, varovanie As String = Nothing, poOprave As String = Nothing
+            Using KedSaOtvori(Of EditMobilnaAplikaciaN)(
+                Sub(f)
+                    Dim taby = Prvok(Of bXtraTabControl)(f, "BXtraTabControl1")
+                    modulyVidno = taby.TabPages.Cast(Of DevExpress.XtraTab.XtraTabPage)().First(Function(t) t.Name = "BXtraTabPageModuly").PageVisible
+                    taby.SelectedTabPage = taby.TabPages.Cast(Of DevExpress.XtraTab.XtraTabPage)().First(Function(t) t.Name = "BXtraTabPageCesty")
+                    Application.DoEvents()
+                    Dim web = Prvok(Of bTextEdit)(f, "BTextEditServerWeb"), lanEdit = Prvok(Of bTextEdit)(f, "BTextEditServerLan"), info = Prvok(Of bLabelControl)(f, "BLabelControl1")
+                    webZGlobalu = web.Text
+                    lanEdit.EditValue = "192.168.1.5/"
+                    lan = lanEdit.Text
+                    web.EditValue = "apps example"
+                    varovanie = info.Text
+                    web.EditValue = "mobil.example"
+                    poOprave = info.Text
+                    f.BSimpleButtonUlozit.PerformClick()
+                End Sub)
+                Dim edp As New EditDetailParametre With {.AplikaciaWin = p.AppWin, .Commit = True, .EditMod = EditMod.Oprava, .EditObject = zar.oMobilnaAplikacia}
+                Dim okno As New EditMobilnaAplikaciaN(edp)
+                okno.GlobalneParametre = glob
+                okno.ShowDialog()
+            End Using
+            Assert.False(modulyVidno)
+            Assert.Equal("http://global.example", webZGlobalu)
+            Assert.Equal("http://192.168.1.5", lan)
+            Assert.StartsWith("WEB", varovanie)
+            Assert.Equal("", poOprave)
+            Dim app = New UnitOfWorkSun(p.AppData).GetObjectByKey(Of tMobilnaAplikacia)(zar.oMobilnaAplikacia.Oid)
+            Assert.Equal("http://192.168.1.5", app.ServerLanAddress)
+            Assert.Equal("http://mobil.example", app.ServerWebAddress)
+            Assert.Equal("/srv/EcoSunWcf", app.WcfAddress)
         End Using
     End Sub
 End Class
