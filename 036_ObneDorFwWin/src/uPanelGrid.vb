@@ -167,7 +167,7 @@ Partial Public Class uPanelGrid
     ''' tuned at run time.
     ''' </summary>
     Private Const RefreshTimerInterval As Integer = 250
-    Public FormatConditionsList As List(Of bStyleFormatConditionStatic)
+    Public FormatConditionsList As New List(Of bStyleFormatConditionStatic)
     Public oSunMapaGridHelper As SunMapaGridHelper
     Public ChildpanelOznacovanieVX As Boolean
     Private _dataSource As Object
