@@ -33,7 +33,7 @@ Public Class ShellPrihlasenieTesty
     <Fact(Skip:="Open: passes alone; after other shell tests in the same process the new environment lacks the user's settings table even after UpdateSchema (the layout control's settings read fails while the form is made, and Mono hides the dialog: Cancel)")>
     Public Sub ZmenaHesla_LenPriZhode_PotomPlatiNoveHeslo()
         Using p As New ShellProstredie()
-            p.PrihlasAInicializuj()
+            p.PrihlasSNastaveniamiUzivatela()
             Dim uzivatel As tUzivatel = p.AppData.AktualnyUzivatel
             Dim vystrahy As New List(Of String)
             DevExpress.XtraEditors.XtraMessageBox.Answer = Function(text, caption, buttons)

@@ -5,7 +5,7 @@ Partial Public NotInheritable Class ShellProstredie
     ''' Logs the default user in as AplikaciaWin.Start does, and brings the user's settings table into the
     ''' schema as the start's data conversion does (the forms' layout controls read the settings).
     ''' </summary>
-    Public Sub PrihlasAInicializuj()
+    Public Sub PrihlasSNastaveniamiUzivatela()
         Assert.True(AppWin.PrihlasenieUzivatela(AppWin, True))
         Using uow As New UnitOfWorkSun(AppData)
             ' The data layer of the relative "EcosunDB.db" outlives an earlier test's folder with the schema it saw there.
