@@ -36,4 +36,245 @@ Public Class ToolsSqlManagerTesty
             End Using
         End Using
     End Sub
+
+    ''' <summary>Two people in a table of the environment's database, written through the manager's tab.</summary>
+    Private Const Osoby As String = "CREATE TABLE osoba (id INTEGER PRIMARY KEY, meno TEXT);" & vbLf & "INSERT INTO osoba (meno) VALUES ('Jano'), ('Fero');"
+
+    Private Shared Function Prostredie(p As ShellProstredie) As ShellProstredie
+        Dim sprava As New SpravaDatovehoProstredia(p.AppWin)
+        Assert.True(sprava.AutoStart(True, "", "", False))
+        Assert.True(sprava.NastavDefaultDataLayer(sprava))
+        ' The manager is a window of the running program: a user is logged in.
+        Assert.True(p.AppWin.PrihlasenieUzivatela(p.AppWin, True))
+        Return p
+    End Function
+
+    ''' <summary>The list box's double click, as the user gives it.</summary>
+    Private Shared Sub Dvojklik(c As Control)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' The manager opens with the grid's SQL in a tab; a script run in the tab shows its last result in the
+    ''' tab's grid and is kept in the history, which the manager opened again still lists and opens in a new tab.
+    ''' </summary>
+    <Fact>
+    Public Sub SqlManager_SkriptVZalozke_VysledokAHistoria()
+        Using p = Prostredie(New ShellProstredie())
+            Dim skript = Osoby & vbLf & "SELECT meno FROM osoba ORDER BY id;"
+            Using m As New SqlManagerOkno(p, "SELECT * FROM tUzivatelBase")
+                Assert.Equal("SELECT * FROM tUzivatelBase", m.Editor.Sql)
+                Dim v = m.Spusti(skript)
+                Assert.Null(v.Chyba)
+                Dim grid = m.Dokument.AktualnyGrid()
+                Assert.Equal(2, grid.RowCount)
+                Assert.Equal("Fero", grid.GetRowCellValue(1, "meno"))
+            End Using
+            Using m As New SqlManagerOkno(p)
+                Dim historia = Prvok(Of bListBox)(m.Okno, "Historia")
+                Dim polozka = historia.Items.Cast(Of SqlManager.SqlHistoriaPolozka)().Single()
+                Assert.Equal(skript, polozka.Sql)
+                historia.SelectedItem = polozka
+                Dvojklik(historia)
+                Assert.Equal(skript, m.Editor.Sql)
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>The selected text saved as a snippet is listed under its name and opens in a new tab.</summary>
+    <Fact>
+    Public Sub SqlManager_UryvokUlozenyAVlozeny()
+        Using p = Prostredie(New ShellProstredie())
+            Using m As New SqlManagerOkno(p)
+                m.Editor.Sql = "SELECT 1;" & vbLf & "SELECT COUNT(*) FROM tUzivatelBase;"
+                Dim text = m.Editor.Controls.Find("TextSql", True).OfType(Of RichTextBox)().First()
+                text.Select(10, text.TextLength - 10)
+                Using KedSaOtvori(Of frmDialogZadajText)(Sub(f)
+                                                             f.TextZadany.Text = "pocet"
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+                    m.Klikni("MenuSnippet")
+                End Using
+                Dim uryvky = Prvok(Of bListBox)(m.Okno, "Snippety")
+                Assert.Equal({"pocet"}, uryvky.Items.Cast(Of String)())
+                uryvky.SelectedIndex = 0
+                Dvojklik(uryvky)
+                Assert.Equal("SELECT COUNT(*) FROM tUzivatelBase;", m.Editor.Sql)
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>The plan button shows the engine's query plan of the statement, not its rows.</summary>
+    <Fact>
+    Public Sub SqlManager_PlanDotazu()
+        Using p = Prostredie(New ShellProstredie())
+            Using m As New SqlManagerOkno(p)
+                m.Spusti(Osoby)
+                m.Editor.Sql = "SELECT meno FROM osoba WHERE id = 2"
+                m.Klikni("btnExplain")
+                Dim t = m.Dokument.PoslednyVysledok.Tabulky.Single()
+                Assert.Contains("detail", t.Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName))
+                Assert.Contains("osoba", CStr(t.Rows(0)("detail")))
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>Begin, a delete, Rollback: the tab's transaction is undone and the rows are all there.</summary>
+    <Fact>
+    Public Sub SqlManager_TransakciaVratenaSpat()
+        Using p = Prostredie(New ShellProstredie())
+            Using m As New SqlManagerOkno(p)
+                m.Spusti(Osoby)
+                m.Klikni("btnBegin")
+                Assert.True(m.Dokument.Session.MaTransakciu)
+                Assert.Null(m.Spusti("DELETE FROM osoba;").Chyba)
+                Assert.Equal(0L, CLng(m.Spusti("SELECT COUNT(*) FROM osoba;").Tabulky(0).Rows(0)(0)))
+                m.Klikni("btnRollback")
+                Assert.False(m.Dokument.Session.MaTransakciu)
+                Assert.Equal(2L, CLng(m.Spusti("SELECT COUNT(*) FROM osoba;").Tabulky(0).Rows(0)(0)))
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>The object tree's node of a table.</summary>
+    Private Shared Function UzolTabulky(m As SqlManagerOkno, nazov As String) As TreeNode
+        Return m.Strom.Nodes.Cast(Of TreeNode)().Where(Function(n) n.Text = "TABLE").SelectMany(Function(n) n.Nodes.Cast(Of TreeNode)()).FirstOrDefault(Function(n) n.Text = nazov)
+    End Function
+
+    ''' <summary>
+    ''' The object tree lists the tables (the environment's and one made in the tab); the table opened from it is
+    ''' shown for editing, a CSV file imported into it adds its rows, and "Apply" writes them to the database.
+    ''' </summary>
+    <Fact>
+    Public Sub SqlManager_StromObjektov_CsvImportDoTabulky()
+        Using p = Prostredie(New ShellProstredie())
+            Dim csv = Path.Combine(p.Adresar, "osoby.csv")
+            File.WriteAllText(csv, "id;meno" & vbLf & "3;Ivan" & vbLf & "4;Mara" & vbLf)
+            Using m As New SqlManagerOkno(p)
+                m.Spusti(Osoby)
+                m.ObnovExplorer()
+                Assert.NotNull(UzolTabulky(m, "tUzivatelBase"))
+                m.Strom.SelectedNode = UzolTabulky(m, "osoba")
+                m.Klikni("MenuPrezerat")
+                Assert.Empty(m.Hlasky)
+                Assert.Equal({"Jano", "Fero"}, m.Dokument.DataEdit.Tabulka.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("meno"))))
+
+                Dim subor = SqlManagerOkno.KedSaPytaSubor(csv)
+                Dim oddelovac = KedSaOtvori(Of frmDialogZadajText)(Sub(f) f.cmdOK.PerformClick())
+                Dim mapovanie = KedSaOtvori(Of SqlManager.SqlCsvImport)(Sub(f) Prvok(Of Button)(f, "btnOk").PerformClick())
+                m.Klikni("MenuImport")
+                m.Cakaj(Function() m.Dokument.DataEdit.Tabulka.Rows.Count = 4)
+                subor.Dispose() : oddelovac.Dispose() : mapovanie.Dispose()
+                m.Klikni("MenuPouzit")
+                Assert.Equal({"Jano", "Fero", "Ivan", "Mara"}, m.Spusti("SELECT meno FROM osoba ORDER BY id;").Tabulky(0).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>The backup of the SQLite database is written to the file chosen: a database holding the tables and their rows.</summary>
+    <Fact>
+    Public Sub SqlManager_ZalohaZapiseTabulky()
+        Using p = Prostredie(New ShellProstredie())
+            Dim subor = Path.Combine(p.Adresar, "zaloha.sqlite")
+            Using m As New SqlManagerOkno(p)
+                m.Spusti(Osoby)
+                Using SqlManagerOkno.KedSaPytaSubor(subor)
+                    m.Klikni("MenuZaloha")
+                    m.Cakaj(Function() m.Editor.Sql.Contains(subor))
+                End Using
+            End Using
+            Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & subor)
+                c.Open()
+                Using cmd = c.CreateCommand()
+                    cmd.CommandText = "SELECT group_concat(meno) FROM osoba"
+                    Assert.Equal("Jano,Fero", CStr(cmd.ExecuteScalar()))
+                    cmd.CommandText = "SELECT COUNT(*) FROM tUzivatelBase"
+                    Assert.True(CLng(cmd.ExecuteScalar()) >= 1)
+                End Using
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The SQL monitor opened from the main window's System menu lists the SQL the data layer runs while it is
+    ''' open: records read through a unit of work show as their SELECT.
+    ''' </summary>
+    <Fact>
+    Public Sub SqlMonitor_ZobraziDotazDatovejVrstvy()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno)
+                         okno.BarManagerMdi.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = "BarButtonItemSQLMonitor").PerformClick()
+                         Using monitor = DirectCast(okno.lListenForm, SQLMonitorForm)
+                             Application.DoEvents()
+                             Using uow As New UnitOfWorkSun(p.AppData)
+                                 Assert.NotNull(uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", "Administrátor")))
+                             End Using
+                             Application.DoEvents()
+                             Dim zoznam = DirectCast(Prvok(Of DevExpress.XtraGrid.GridControl)(monitor, "GridControlSql").DataSource, DataTable)
+                             Assert.Contains(zoznam.Rows.Cast(Of DataRow)(), Function(r) CStr(r("Sql")).StartsWith("SELECT", StringComparison.OrdinalIgnoreCase) AndAlso CStr(r("Sql")).Contains("tUzivatel"))
+                             monitor.Close()
+                         End Using
+                     End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A trace of the data layer's SQL analysed: each executed statement is a row, closed by its result line
+    ''' with the time it took and the rows it returned.
+    ''' </summary>
+    <Fact>
+    Public Sub AnalyzaSql_PrikazyStopy()
+        Using p = Prostredie(New ShellProstredie())
+            Dim stopa = "14.12.2026 10:00:00.000" & vbTab & "Executing sql 'select N0.""Oid"" from ""tUzivatelBase"" N0' with parameters {}" & vbLf &
+                        "14.12.2026 10:00:00.250" & vbTab & "Result: rowcount = 3, total = 120" & vbLf &
+                        "14.12.2026 10:00:01.000" & vbTab & "Executing sql 'update ""tZamok"" set ""PocetInstancii""=?p0' with parameters {2}" & vbLf &
+                        "14.12.2026 10:00:01.100" & vbTab & "Result: rowcount = 1" & vbLf
+            Using okno As New AnalyzaSql(p.AppWin, New MemoryStream(Text.Encoding.UTF8.GetBytes(stopa)))
+                okno.Show()
+                Application.DoEvents()
+                Dim panel = Prvok(Of uPanelGridAnalyzaSql)(okno, "UPanelGridAnalyzaSql1")
+                Dim prikazy = DirectCast(panel.GridControl.DataSource, List(Of tAnalyzaSql))
+                Assert.Equal({3, 1}, prikazy.Select(Function(x) x.RowCount))
+                Assert.Equal(0.25, prikazy(0).TrvanieSek, 3)
+                Assert.StartsWith("update ""tZamok""", prikazy(1).ExecuteSql)
+                okno.Close()
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The editor: F9 runs only the statement under the caret; keywords formatted, lines commented out, a word
+    ''' replaced everywhere through the find bar, undone and redone.
+    ''' </summary>
+    <Fact>
+    Public Sub SqlManager_Editor_PrikazPodKurzoromAUpravy()
+        Using p = Prostredie(New ShellProstredie())
+            Using m As New SqlManagerOkno(p)
+                Dim text = m.Editor.Controls.Find("TextSql", True).OfType(Of RichTextBox)().First()
+                m.Editor.Sql = "SELECT 1 AS prvy;" & vbLf & "SELECT 2 AS druhy;"
+                text.Select(text.TextLength - 3, 0)
+                m.Klikni("btnRun")
+                Assert.Equal("druhy", m.Dokument.PoslednyVysledok.Tabulky.Single().Columns(0).ColumnName)
+
+                m.Editor.Sql = "select meno from osoba where meno = 'select'"
+                m.Klikni("MenuFormat")
+                Assert.Equal("SELECT meno FROM osoba WHERE meno = 'select'", m.Editor.Sql)
+                text.Select(0, 0)
+                m.Klikni("MenuKomentar")
+                Assert.Equal("-- SELECT meno FROM osoba WHERE meno = 'select'", m.Editor.Sql)
+
+                m.Klikni("MenuHladat")
+                Dim hladanie = m.Editor.Controls.Find("Hladanie", True).OfType(Of ToolStrip)().First()
+                hladanie.Items("NajstText").Text = "MENO"
+                hladanie.Items("NahraditText").Text = "priezvisko"
+                hladanie.Items("NahraditVsetko").PerformClick()
+                Assert.Equal("-- SELECT priezvisko FROM osoba WHERE priezvisko = 'select'", m.Editor.Sql)
+                ' Edits less than a second apart are one step: undo gives the text as it was set, redo the result.
+                m.Editor.VratitUpravu(False)
+                Assert.Equal("select meno from osoba where meno = 'select'", m.Editor.Sql)
+                m.Editor.VratitUpravu(True)
+                Assert.Equal("-- SELECT priezvisko FROM osoba WHERE priezvisko = 'select'", m.Editor.Sql)
+            End Using
+        End Using
+    End Sub
 End Class
