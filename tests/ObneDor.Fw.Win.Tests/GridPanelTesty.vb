@@ -166,4 +166,46 @@ Public Class GridPanelTesty
             Assert.Equal({vybrany}, vlastnici.Where(Function(kv) kv.Value = druhy).Select(Function(kv) kv.Key).ToArray())
         End Using
     End Sub
+
+    ''' <summary>The table list (GridListOfTablesN, the "Zoznam tabuliek" window a product's menu opens, with the
+    ''' table-management right) lists the environment's tables; Data on a table opens its grid with its rows.</summary>
+    <Fact>
+    Public Sub ZoznamTabuliek_DataOtvoriGridTabulky()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            Using uow As New UnitOfWorkSun(p.AppData)
+                uow.GetObjectByKey(Of tUzivatel)(p.AppData.AktualnyUzivatel.Oid).NastavOpravnenie("SpravaTabuliek", ePristup.Povolené)
+                uow.CommitChanges()
+            End Using
+            p.AppData.NacitajOpravnenieAktualnehoUzivatela(False)
+            Dim uowK As New UnitOfWorkSun(p.AppData)
+            Dim k1 As New tKraj(uowK) With {.Kraj = "Prešovský", .KrajKod = "PO"}
+            uowK.CommitChanges()
+            Dim tabulky As New List(Of String)
+            Dim videne As New List(Of String)
+            Using okno As New GridListOfTablesN(p.AppWin)
+                okno.Show()
+                Application.DoEvents()
+                Dim strom = Prvok(Of DevExpress.XtraTreeList.TreeList)(okno, "BTreeList1")
+                For Each n As DevExpress.XtraTreeList.Nodes.TreeListNode In strom.Nodes
+                    Dim t = TryCast(strom.GetRow(n.Id), tZoznamTabuliek)
+                    If t IsNot Nothing Then tabulky.Add(t.Tabulka)
+                    If t IsNot Nothing AndAlso t.Tabulka = "tKraj" Then strom.FocusedNode = n
+                Next
+                Using KedSaOtvori(Of frmVyberZGridu)(
+                    Sub(f)
+                        videne.AddRange(Riadky(Prvok(Of uPanelGrid)(f, "UPanelGridVyber"), "Kraj"))
+                        f.Close()
+                    End Sub)
+                    Dim panel = Prvok(Of upanelfreeListOfTables)(okno, "UpanelfreeListOfTables1")
+                    CType(CType(panel, Object).BBarManager1, DevExpress.XtraBars.BarManager).Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = "BarButtonItemData1").PerformClick()
+                    Application.DoEvents()
+                End Using
+                okno.Close()
+            End Using
+            Assert.Contains("tKraj", tabulky)
+            Assert.Contains("tUzivatel", tabulky)
+            Assert.Equal({"Prešovský"}, videne)
+        End Using
+    End Sub
 End Class
