@@ -40,4 +40,25 @@ Public Class FiltreRozlozeniaTesty
             Assert.Contains("[Kraj] = 'Košický'", ulozene)
         End Using
     End Sub
+
+    ''' <summary>The grid's layout is saved when its window closes and restored when it opens again: a filter set
+    ''' in the code-list grid is still on the next time the code list opens.</summary>
+    <Fact(Skip:="Open: the layout file the closing code-list window writes (ZakladneRozlozenie/grv__...GridView.xml) holds the grid's columns but no filter; the layout saved at close is not the view's state after the filter (deferred-restore / save path not traced)")>
+    Public Sub Rozlozenie_FilterOstanePoZnovuOtvoreni()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            Dim vybrany As String = Nothing
+            GridPanelTesty.NaKrajoch(p, {"Nitriansky", "Košický", "Trnavský"},
+                Sub(f, panel)
+                    Dim v = panel.GridView
+                    v.FocusedColumn = v.Columns("Oid")
+                    v.FocusedRowHandle = 2
+                    vybrany = CStr(v.GetRowCellValue(2, "Kraj"))
+                    GridPanelTesty.Klik(panel, "BarButtonItemFilterHodnota")
+                End Sub)
+            Dim znovu As String() = Nothing
+            GridPanelTesty.NaKrajoch(p, {}, Sub(f, panel) znovu = GridPanelTesty.Riadky(panel, "Kraj"))
+            Assert.Equal({vybrany}, znovu)
+        End Using
+    End Sub
 End Class
