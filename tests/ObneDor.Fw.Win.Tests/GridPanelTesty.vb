@@ -167,45 +167,92 @@ Public Class GridPanelTesty
         End Using
     End Sub
 
-    ''' <summary>The table list (GridListOfTablesN, the "Zoznam tabuliek" window a product's menu opens, with the
-    ''' table-management right) lists the environment's tables; Data on a table opens its grid with its rows.</summary>
+    ''' <summary>Opens the table list (GridListOfTablesN, the "Zoznam tabuliek" window a product's menu opens, with the
+    ''' table-management right), focuses the given table and runs the check on the window and its panel.</summary>
+    Private Shared Sub VZozname(p As ShellProstredie, tabulka As String, co As Action(Of GridListOfTablesN, List(Of String), Action(Of String)))
+        Using uow As New UnitOfWorkSun(p.AppData)
+            uow.GetObjectByKey(Of tUzivatel)(p.AppData.AktualnyUzivatel.Oid).NastavOpravnenie("SpravaTabuliek", ePristup.Povolené)
+            uow.CommitChanges()
+        End Using
+        p.AppData.NacitajOpravnenieAktualnehoUzivatela(False)
+        Dim tabulky As New List(Of String)
+        Using okno As New GridListOfTablesN(p.AppWin)
+            okno.Show()
+            Application.DoEvents()
+            Dim strom = Prvok(Of DevExpress.XtraTreeList.TreeList)(okno, "BTreeList1")
+            For Each n As DevExpress.XtraTreeList.Nodes.TreeListNode In strom.Nodes
+                Dim t = TryCast(strom.GetRow(n.Id), tZoznamTabuliek)
+                If t IsNot Nothing Then tabulky.Add(t.Tabulka)
+                If t IsNot Nothing AndAlso t.Tabulka = tabulka Then strom.FocusedNode = n
+            Next
+            Dim panel = Prvok(Of upanelfreeListOfTables)(okno, "UpanelfreeListOfTables1")
+            Dim klik As Action(Of String) = Sub(polozka) CType(CType(panel, Object).BBarManager1, DevExpress.XtraBars.BarManager).Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = polozka).PerformClick()
+            co(okno, tabulky, klik)
+            Application.DoEvents()
+            okno.Close()
+        End Using
+    End Sub
+
+    ''' <summary>The table list lists the environment's tables; Data on a table opens its grid with its rows.</summary>
     <Fact>
     Public Sub ZoznamTabuliek_DataOtvoriGridTabulky()
         Using p As New ShellProstredie()
             p.PrihlasAInicializuj()
-            Using uow As New UnitOfWorkSun(p.AppData)
-                uow.GetObjectByKey(Of tUzivatel)(p.AppData.AktualnyUzivatel.Oid).NastavOpravnenie("SpravaTabuliek", ePristup.Povolené)
-                uow.CommitChanges()
-            End Using
-            p.AppData.NacitajOpravnenieAktualnehoUzivatela(False)
             Dim uowK As New UnitOfWorkSun(p.AppData)
             Dim k1 As New tKraj(uowK) With {.Kraj = "Prešovský", .KrajKod = "PO"}
             uowK.CommitChanges()
-            Dim tabulky As New List(Of String)
+            Dim tabulky As List(Of String) = Nothing
             Dim videne As New List(Of String)
-            Using okno As New GridListOfTablesN(p.AppWin)
-                okno.Show()
-                Application.DoEvents()
-                Dim strom = Prvok(Of DevExpress.XtraTreeList.TreeList)(okno, "BTreeList1")
-                For Each n As DevExpress.XtraTreeList.Nodes.TreeListNode In strom.Nodes
-                    Dim t = TryCast(strom.GetRow(n.Id), tZoznamTabuliek)
-                    If t IsNot Nothing Then tabulky.Add(t.Tabulka)
-                    If t IsNot Nothing AndAlso t.Tabulka = "tKraj" Then strom.FocusedNode = n
-                Next
-                Using KedSaOtvori(Of frmVyberZGridu)(
-                    Sub(f)
-                        videne.AddRange(Riadky(Prvok(Of uPanelGrid)(f, "UPanelGridVyber"), "Kraj"))
-                        f.Close()
-                    End Sub)
-                    Dim panel = Prvok(Of upanelfreeListOfTables)(okno, "UpanelfreeListOfTables1")
-                    CType(CType(panel, Object).BBarManager1, DevExpress.XtraBars.BarManager).Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = "BarButtonItemData1").PerformClick()
-                    Application.DoEvents()
-                End Using
-                okno.Close()
-            End Using
+            VZozname(p, "tKraj",
+                Sub(okno, zoznam, klik)
+                    tabulky = zoznam
+                    Using KedSaOtvori(Of frmVyberZGridu)(
+                        Sub(f)
+                            videne.AddRange(Riadky(Prvok(Of uPanelGrid)(f, "UPanelGridVyber"), "Kraj"))
+                            f.Close()
+                        End Sub)
+                        klik("BarButtonItemData1")
+                    End Using
+                End Sub)
             Assert.Contains("tKraj", tabulky)
             Assert.Contains("tUzivatel", tabulky)
             Assert.Equal({"Prešovský"}, videne)
+        End Using
+    End Sub
+
+    ''' <summary>Columns on a table of the list open the column definition (DefinovanieStlpcov with its column tree
+    ''' uPanelTreeStlpce), which offers the table class's fields.</summary>
+    <Fact>
+    Public Sub ZoznamTabuliek_DefinovanieStlpcovPonukaPolia()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            Dim polia As New List(Of String)
+            VZozname(p, "tKraj",
+                Sub(okno, zoznam, klik)
+                    Using KedSaOtvori(Of DefinovanieStlpcov)(
+                        Sub(d)
+                            Dim strom = Prvok(Of DevExpress.XtraTreeList.TreeList)(d, "BTreeList1")
+                            Dim zber As Action(Of DevExpress.XtraTreeList.Nodes.TreeListNodes) = Nothing
+                            zber = Sub(uzly)
+                                       For Each n As DevExpress.XtraTreeList.Nodes.TreeListNode In uzly
+                                           polia.Add(CStr(n.GetValue(0)))
+                                           zber(n.Nodes)
+                                       Next
+                                   End Sub
+                            zber(strom.Nodes)
+                            d.Close()
+                        End Sub)
+                        ' The user right-clicks the table's row and picks Columns in its menu.
+                        Dim strom = Prvok(Of DevExpress.XtraTreeList.TreeList)(okno, "BTreeList1")
+                        Dim riadok = strom.Controls.OfType(Of TreeView)().First().Nodes.Cast(Of TreeNode)().First(Function(t) t.Tag Is strom.FocusedNode)
+                        Dim menu As New DevExpress.XtraTreeList.Menu.TreeListMenu(strom)
+                        Dim bod = New Point(riadok.Bounds.Left + 5, riadok.Bounds.Top + 2)
+                        Prvok(Of upanelfreeListOfTables)(okno, "UpanelfreeListOfTables1").ZobrazPopupMenu(strom, New DevExpress.XtraTreeList.PopupMenuShowingEventArgs(menu, bod, True))
+                        menu.Items.Cast(Of DevExpress.Utils.Menu.DXMenuItem)().First(Function(i) Equals(i.Tag, 7)).GenerateClickEvent()
+                    End Using
+                End Sub)
+            Assert.Contains("Kraj", polia)
+            Assert.Contains("KrajKod", polia)
         End Using
     End Sub
 End Class
