@@ -49,7 +49,7 @@ Public Class ShellInfoTesty
     <Fact>
     Public Sub ErrorForm_UkazeChybuAVarovanie()
         Using p As New ShellProstredie()
-            Assert.True(p.AppWin.PrihlasenieUzivatela(p.AppWin, True))
+            p.PrihlasAInicializuj()
             Dim chyba As Exception
             Try
                 Throw New InvalidOperationException("skúšobná chyba")

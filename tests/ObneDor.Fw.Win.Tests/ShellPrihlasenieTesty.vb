@@ -30,7 +30,7 @@ Public Class ShellPrihlasenieTesty
     End Sub
 
     ''' <summary>frmZmenaHesla takes a new password only when both entries match; the user then logs in with it.</summary>
-    <Fact(Skip:="Open: passes alone; after other shell tests in the same process the new environment lacks the user's settings table even after UpdateSchema (the layout control's settings read fails while the form is made, and Mono hides the dialog: Cancel)")>
+    <Fact>
     Public Sub ZmenaHesla_LenPriZhode_PotomPlatiNoveHeslo()
         Using p As New ShellProstredie()
             p.PrihlasAInicializuj()

@@ -7,9 +7,9 @@ Partial Public NotInheritable Class ShellProstredie
     ''' </summary>
     Public Sub PrihlasAInicializuj()
         Assert.True(AppWin.PrihlasenieUzivatela(AppWin, True))
+        ' As ResetDatalayer does when the data need a conversion: a layer that may create missing tables.
+        AppData.NastavDefaultDataLayerSun(AppData.SpolocneAppData.ConnectStringSun, DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)
         Using uow As New UnitOfWorkSun(AppData)
-            ' The data layer of the relative "EcosunDB.db" outlives an earlier test's folder with the schema it saw there.
-            DirectCast(uow.DataLayer, DevExpress.Xpo.BaseDataLayer).ClearStatesCache()
             uow.UpdateSchema(GetType(tNastaveniaUzivatel))
         End Using
     End Sub
