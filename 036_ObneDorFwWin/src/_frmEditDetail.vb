@@ -301,6 +301,13 @@ Public Class _frmEditDetail
         _editObject?.Save()
         If EDP Is Nothing OrElse EDP.Commit Then _uow?.CommitChanges()
         RaiseEvent AfterSave()
+        ' The grid the form was opened from hears of the stored record (its hooks) and shows it.
+        Dim panel = PanelGridParent
+        If panel IsNot Nothing Then
+            If _editMod = EditMod.Novy Then panel.UdalostUlozeniaNovyZaznam(_editObject)
+            panel.VyvolajZmenaGriduZEditFormu(Me, _editObject, EDP.Commit, eSaveStatus.Saved)
+            If EDP.Commit Then panel.RefreshGrid()
+        End If
         Return True
     End Function
 
@@ -349,6 +356,8 @@ Public Class _frmEditDetail
         ctrl.DataBindings.Clear()
         Dim b As New Binding(vlastnostCtrl, obj, clen, True, DataSourceUpdateMode.OnPropertyChanged)
         b.NullValue = Nothing
+        ' An empty value comes back from the editor as DBNull (Mono formats Nothing so): the object takes Nothing.
+        AddHandler b.Parse, Sub(s, e) If TypeOf e.Value Is DBNull Then e.Value = Nothing
         ctrl.DataBindings.Add(b)
         If _readOnly AndAlso TypeOf ctrl Is BaseEdit Then CType(ctrl, BaseEdit).Properties.ReadOnly = True
     End Sub

@@ -33,7 +33,7 @@ Public Class ShellPrihlasenieTesty
     <Fact>
     Public Sub ZmenaHesla_LenPriZhode_PotomPlatiNoveHeslo()
         Using p As New ShellProstredie()
-            p.PrihlasAInicializuj()
+            p.PrihlasSNastaveniamiUzivatela()
             Dim uzivatel As tUzivatel = p.AppData.AktualnyUzivatel
             Dim vystrahy As New List(Of String)
             DevExpress.XtraEditors.XtraMessageBox.Answer = Function(text, caption, buttons)

@@ -5,7 +5,7 @@ Partial Public NotInheritable Class ShellProstredie
     ''' Logs the default user in as AplikaciaWin.Start does, and brings the user's settings table into the
     ''' schema as the start's data conversion does (the forms' layout controls read the settings).
     ''' </summary>
-    Public Sub PrihlasAInicializuj()
+    Public Sub PrihlasSNastaveniamiUzivatela()
         Assert.True(AppWin.PrihlasenieUzivatela(AppWin, True))
         ' As ResetDatalayer does when the data need a conversion: a layer that may create missing tables.
         AppData.NastavDefaultDataLayerSun(AppData.SpolocneAppData.ConnectStringSun, DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)
