@@ -49,7 +49,7 @@ Public Class ShellInfoTesty
     <Fact>
     Public Sub ErrorForm_UkazeChybuAVarovanie()
         Using p As New ShellProstredie()
-            p.PrihlasAInicializuj()
+            p.PrihlasSNastaveniamiUzivatela()
             Dim chyba As Exception
             Try
                 Throw New InvalidOperationException("skúšobná chyba")

@@ -17,7 +17,7 @@ Public Class ShellProstrediaTesty
     End Sub
 
     ''' <summary>The list opened from the login dialog offers the environments; the one picked (Vybrať) comes back to the login.</summary>
-    <Fact(Skip:="Open: the list's grid panel (uPanelGrid.InitAsParent, uPanelGrid.5.vb:512) reads the logged-in user's rights, and the list is opened with nobody logged in (from the login dialog; the System menu's Správa DP opens it on a fresh AplikaciaData)")>
+    <Fact(Skip:="Open: the list is opened with nobody logged in (from the login dialog; the System menu's Správa DP opens it on a fresh AplikaciaData), and its grid panel reads the current user's rights and settings on the way (uPanelGrid.5.vb:512, SpravcaRozlozeniPohlad.vb:395, StlpceHelper.vb:416 throw on no user; past them the grid has no XpoProvider column for GridDatoveProstredia.vb:46)")>
     Public Sub ZoznamProstredi_VybraneProstredieSaVrati()
         Using p As New ShellProstredie()
             Dim sprava As New SpravaDatovehoProstredia(p.AppWin)

@@ -45,7 +45,7 @@ Public Class ShellUzivateliaTesty
     <Fact>
     Public Sub GridZamky_UkazeZamokAUvolniNezivy()
         Using p As New ShellProstredie()
-            p.PrihlasAInicializuj()
+            p.PrihlasSNastaveniamiUzivatela()
             Dim srdce = p.SpustiSrdce()
             Dim uow As New UnitOfWorkSun(p.AppData)
             Dim iny As New tUzivatel(uow) With {.LoginMeno = "Iny"}
