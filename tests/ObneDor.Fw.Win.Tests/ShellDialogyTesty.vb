@@ -49,4 +49,21 @@ Public Class ShellDialogyTesty
         End Using
         Assert.Equal(#2/1/2026#, od)
     End Sub
+
+    ''' <summary>Info.Ync (DialogYnc, one dialog the program shows again and again over its main window) answers with the button pressed: Nie, then Áno.</summary>
+    <Fact>
+    Public Sub Ync_OdpovedaStlacenymTlacidlom()
+        Using p As New ShellProstredie()
+            Dim odpovede As New List(Of DialogResult)
+            p.Spusti(Sub(okno)
+                         For Each tlacidlo In {"btnNie", "btnAno"}
+                             Using KedSaUkaze(Of DialogYnc)(Sub(f) Prvok(Of Button)(f, tlacidlo).PerformClick())
+                                 odpovede.Add(Info.Ync.ShowDialog("Uložiť", "Uložiť zmeny?", "Doklad bol zmenený"))
+                             End Using
+                         Next
+                     End Sub)
+            Assert.Equal("No,Yes", String.Join(",", odpovede))
+            Assert.Equal("Uložiť", Info.Ync.Text)
+        End Using
+    End Sub
 End Class

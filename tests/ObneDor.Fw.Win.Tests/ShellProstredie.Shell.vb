@@ -41,10 +41,16 @@ Public Module ShellDialogyShell
     Public Function KedSaUkaze(Of T As Form)(odpoved As Action(Of T)) As Timer
         Dim sledovac As New Timer With {.Interval = 150}
         Dim hotovo As Boolean = False
+        Dim videny As Form = Nothing
         AddHandler sledovac.Tick,
             Sub()
                 If hotovo Then Return
                 Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso (TypeOf x IsNot bXtraForm OrElse DirectCast(CObj(x), bXtraForm).Loaded))
+                ' Any other form is answered a tick after it was first seen shown.
+                If f IsNot Nothing AndAlso TypeOf f IsNot bXtraForm AndAlso f IsNot videny Then
+                    videny = f
+                    Return
+                End If
                 If f Is Nothing Then Return
                 hotovo = True
                 sledovac.Stop()
