@@ -7,9 +7,9 @@ Partial Public NotInheritable Class ShellProstredie
     ''' </summary>
     Public Sub PrihlasSNastaveniamiUzivatela()
         Assert.True(AppWin.PrihlasenieUzivatela(AppWin, True))
+        ' As ResetDatalayer does when the data need a conversion: a layer that may create missing tables.
+        AppData.NastavDefaultDataLayerSun(AppData.SpolocneAppData.ConnectStringSun, DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)
         Using uow As New UnitOfWorkSun(AppData)
-            ' The data layer of the relative "EcosunDB.db" outlives an earlier test's folder with the schema it saw there.
-            DirectCast(uow.DataLayer, DevExpress.Xpo.BaseDataLayer).ClearStatesCache()
             uow.UpdateSchema(GetType(tNastaveniaUzivatel))
         End Using
     End Sub
@@ -41,10 +41,16 @@ Public Module ShellDialogyShell
     Public Function KedSaUkaze(Of T As Form)(odpoved As Action(Of T)) As Timer
         Dim sledovac As New Timer With {.Interval = 150}
         Dim hotovo As Boolean = False
+        Dim videny As Form = Nothing
         AddHandler sledovac.Tick,
             Sub()
                 If hotovo Then Return
                 Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso (TypeOf x IsNot bXtraForm OrElse DirectCast(CObj(x), bXtraForm).Loaded))
+                ' Any other form is answered a tick after it was first seen shown.
+                If f IsNot Nothing AndAlso TypeOf f IsNot bXtraForm AndAlso f IsNot videny Then
+                    videny = f
+                    Return
+                End If
                 If f Is Nothing Then Return
                 hotovo = True
                 sledovac.Stop()
