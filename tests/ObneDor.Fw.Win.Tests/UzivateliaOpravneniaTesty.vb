@@ -51,4 +51,40 @@ Public Class UzivateliaOpravneniaTesty
             End Using
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Groups > New opens EditUzivatelSkupina; the group saved gets every right of the catalogue at its default
+    ''' (refused), so its user is refused what the administrators' group is allowed.
+    ''' </summary>
+    <Fact>
+    Public Sub NovaSkupina_MaOpravneniaKatalogu_JejPouzivatelJeOdmietnuty()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno)
+                         p.NaplnOpravnenia()
+                         p.RegistrujSystemoveOkna()
+                         Try
+                             p.AppData.NastaveniaFw.Uzivatel.ModalneEditFormy = True
+                             Dim grid = p.OtvorZMenu(Of GridUzivatelSkupina)(okno, "BarSYSTEMSystemSkupiny")
+                             Dim panel = Prvok(Of uPanelGridUzivatel)(grid, "uPanelGridUzivatelSkupina")
+                             p.ObsluzFormu(Of EditUzivatelSkupina)(Sub() p.TlacidloPanela(panel, "BarButtonItemNovy").PerformClick(),
+                                                                   Sub(f)
+                                                                       Prvok(Of DevExpress.XtraEditors.BaseEdit)(f, "BTextEditLoginMeno").EditValue = "Obchod"
+                                                                       Prvok(Of DevExpress.XtraEditors.BaseEdit)(f, "BImageComboBoxEditTypSkupiny").EditValue = eTypUzivatel.UzivatelSkupinaUroven0
+                                                                       f.BarButtonItemUlozZavri.PerformClick()
+                                                                   End Sub)
+                         Finally
+                             p.OdregistrujSystemoveOkna()
+                         End Try
+                     End Sub)
+            Using uow As New UnitOfWorkSun(p.AppData)
+                Dim obchod = uow.FindObject(Of tUzivatelSkupina)(CriteriaOperator.Parse("LoginMeno = ?", "Obchod"))
+                Assert.NotNull(obchod)
+                Assert.Equal(New XPCollection(Of tOpravnenieTyp)(uow).Count, obchod.Opravnenia.Count)
+                Dim jana As New tUzivatel(uow) With {.LoginMeno = "Jana", .Skupina = obchod}
+                uow.CommitChanges()
+                Assert.Equal(ePristup.Zakázané, jana.Pristup("NastavitOpravnenia"))
+                Assert.Equal(ePristup.Povolené, p.AppData.AktualnyUzivatel.Pristup("NastavitOpravnenia"))
+            End Using
+        End Using
+    End Sub
 End Class
