@@ -100,3 +100,36 @@ Partial Public NotInheritable Class ShellProstredie
         Return panel.BarManagerGrid.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = meno)
     End Function
 End Class
+
+Partial Public NotInheritable Class ShellProstredie
+    ''' <summary>A group of ordinary users with the rights catalogue at its defaults, and a user in it.</summary>
+    Public Function VytvorSkupinuSPouzivatelom(skupina As String, pouzivatel As String) As tUzivatel
+        Using uow As New UnitOfWorkSun(AppData)
+            Dim s As New tUzivatelSkupina(uow) With {.LoginMeno = skupina, .Meno = skupina, .TypUzivatel = eTypUzivatel.UzivatelSkupinaUroven0}
+            Opravnenie.InicializujOpravneniaSolo(s, uow)
+            Dim u As New tUzivatel(uow) With {.LoginMeno = pouzivatel, .Skupina = s}
+            uow.CommitChanges()
+        End Using
+        Return New UnitOfWorkSun(AppData).FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", pouzivatel))
+    End Function
+
+    ''' <summary>Focuses the row of a grid panel whose object passes the test.</summary>
+    Public Sub ZamerajRiadok(panel As uPanelGrid, test As Func(Of Object, Boolean))
+        Dim view = panel.GridView
+        For i = 0 To view.RowCount - 1
+            If test(view.GetRow(i)) Then
+                view.FocusedRowHandle = i
+                Application.DoEvents()
+                Return
+            End If
+        Next
+        Assert.Fail("no such row in " & panel.Name)
+    End Sub
+
+    ''' <summary>The right (its type's Id) as the user reads it afresh.</summary>
+    Public Function PristupPouzivatela(loginMeno As String, idOpravnenia As String) As ePristup
+        Using uow As New UnitOfWorkSun(AppData)
+            Return uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", loginMeno)).Pristup(idOpravnenia)
+        End Using
+    End Function
+End Class

@@ -87,4 +87,34 @@ Public Class UzivateliaOpravneniaTesty
             End Using
         End Using
     End Sub
+
+    ''' <summary>
+    ''' In Groups, the group's right selected in its rights panel is changed through EditZmenaOpravnenia; the
+    ''' group's user reads it allowed afterwards, the other rights stay refused.
+    ''' </summary>
+    <Fact>
+    Public Sub ZmenaOpravneniaSkupiny_PlatiPreJejPouzivatela()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno)
+                         p.NaplnOpravnenia()
+                         p.VytvorSkupinuSPouzivatelom("Obchod", "Jana")
+                         p.RegistrujSystemoveOkna()
+                         Try
+                             Dim grid = p.OtvorZMenu(Of GridUzivatelSkupina)(okno, "BarSYSTEMSystemSkupiny")
+                             p.ZamerajRiadok(Prvok(Of uPanelGridUzivatel)(grid, "uPanelGridUzivatelSkupina"), Function(r) CType(r, tUzivatelSkupina).LoginMeno = "Obchod")
+                             Dim prava = Prvok(Of UpanelGridOpravnenia)(grid, "UPanelGridOpravnenia")
+                             p.ZamerajRiadok(prava, Function(r) CType(r, tOpravnenie).Typ.Id = "ExportDoExcelu")
+                             p.ObsluzFormu(Of EditZmenaOpravnenia)(Sub() p.TlacidloPanela(prava, "BarButtonItemZmenaOpr").PerformClick(),
+                                                                   Sub(f)
+                                                                       Prvok(Of DevExpress.XtraEditors.BaseEdit)(f, "BImageComboBoxEditPristup").EditValue = ePristup.Povolené
+                                                                       Prvok(Of Button)(f, "BSimpleButtonZmenitOpravnenia").PerformClick()
+                                                                   End Sub)
+                         Finally
+                             p.OdregistrujSystemoveOkna()
+                         End Try
+                     End Sub)
+            Assert.Equal(ePristup.Povolené, p.PristupPouzivatela("Jana", "ExportDoExcelu"))
+            Assert.Equal(ePristup.Zakázané, p.PristupPouzivatela("Jana", "Zalohovanie"))
+        End Using
+    End Sub
 End Class
