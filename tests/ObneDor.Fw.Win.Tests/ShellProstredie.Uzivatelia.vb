@@ -119,7 +119,12 @@ Partial Public NotInheritable Class ShellProstredie
         For i = 0 To view.RowCount - 1
             If test(view.GetRow(i)) Then
                 view.FocusedRowHandle = i
-                Application.DoEvents()
+                ' The child panels follow the row once the panel's refresh timer has ticked.
+                Dim koniec = Date.Now.AddMilliseconds(700)
+                While Date.Now < koniec
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(20)
+                End While
                 Return
             End If
         Next
