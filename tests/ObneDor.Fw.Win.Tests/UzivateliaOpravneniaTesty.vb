@@ -117,4 +117,36 @@ Public Class UzivateliaOpravneniaTesty
             Assert.Equal(ePristup.Zakázané, p.PristupPouzivatela("Jana", "Zalohovanie"))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' In Groups, KopirujOpravnenia copies the administrators' rights onto a group: the group's user is then allowed
+    ''' what they were, but the management of users is never copied from the administrators.
+    ''' </summary>
+    <Fact>
+    Public Sub KopirovanieOpravneniOdAdministratorov_BezSpravyPouzivatelov()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno)
+                         p.NaplnOpravnenia()
+                         p.VytvorSkupinuSPouzivatelom("Obchod", "Jana")
+                         p.RegistrujSystemoveOkna()
+                         Try
+                             Dim grid = p.OtvorZMenu(Of GridUzivatelSkupina)(okno, "BarSYSTEMSystemSkupiny")
+                             p.ZamerajRiadok(Prvok(Of uPanelGridUzivatel)(grid, "uPanelGridUzivatelSkupina"), Function(r) CType(r, tUzivatelSkupina).LoginMeno = "Obchod")
+                             Dim prava = Prvok(Of UpanelGridOpravnenia)(grid, "UPanelGridOpravnenia")
+                             Assert.Equal("Obchod", CType(prava.ParentObject, tUzivatelSkupina).LoginMeno)
+                             p.ObsluzFormu(Of KopirujOpravnenia)(Sub() p.TlacidloPanela(prava, "BarButtonItemCopyOpr").PerformClick(),
+                                                                 Sub(f)
+                                                                     Dim odKoho = prava.ParentObject.Session.FindObject(Of tUzivatelSkupina)(CriteriaOperator.Parse("LoginMeno = ?", "Administrátori"))
+                                                                     Prvok(Of DevExpress.XtraEditors.BaseEdit)(f, "BGridLookUpEditUzivBase").EditValue = odKoho
+                                                                     Prvok(Of Button)(f, "cmdOK").PerformClick()
+                                                                 End Sub)
+                         Finally
+                             p.OdregistrujSystemoveOkna()
+                         End Try
+                     End Sub)
+            Assert.Equal(ePristup.Povolené, p.PristupPouzivatela("Jana", "ExportDoExcelu"))
+            Assert.Equal(ePristup.Povolené, p.PristupPouzivatela("Jana", "NastavitOpravnenia"))
+            Assert.Equal(ePristup.Zakázané, p.PristupPouzivatela("Jana", "SpravaPouzivatelov"))
+        End Using
+    End Sub
 End Class
