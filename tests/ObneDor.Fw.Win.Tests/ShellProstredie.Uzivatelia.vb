@@ -103,11 +103,11 @@ End Class
 
 Partial Public NotInheritable Class ShellProstredie
     ''' <summary>A group of ordinary users with the rights catalogue at its defaults, and a user in it.</summary>
-    Public Function VytvorSkupinuSPouzivatelom(skupina As String, pouzivatel As String) As tUzivatel
+    Public Function VytvorSkupinuSPouzivatelom(skupina As String, pouzivatel As String, Optional heslo As String = Nothing) As tUzivatel
         Using uow As New UnitOfWorkSun(AppData)
             Dim s As New tUzivatelSkupina(uow) With {.LoginMeno = skupina, .Meno = skupina, .TypUzivatel = eTypUzivatel.UzivatelSkupinaUroven0}
             Opravnenie.InicializujOpravneniaSolo(s, uow)
-            Dim u As New tUzivatel(uow) With {.LoginMeno = pouzivatel, .Skupina = s}
+            Dim u As New tUzivatel(uow) With {.LoginMeno = pouzivatel, .Skupina = s, .Heslo = heslo}
             uow.CommitChanges()
         End Using
         Return New UnitOfWorkSun(AppData).FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", pouzivatel))

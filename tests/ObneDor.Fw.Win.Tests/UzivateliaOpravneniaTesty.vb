@@ -149,4 +149,43 @@ Public Class UzivateliaOpravneniaTesty
             Assert.Equal(ePristup.Zakázané, p.PristupPouzivatela("Jana", "SpravaPouzivatelov"))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' In Users, the stand-in of a user is changed (Zastupovanie, then EditZmenaZastupujuceho) once the user's own
+    ''' password is confirmed; the user is then stood in for by the one chosen.
+    ''' </summary>
+    <Fact>
+    Public Sub ZmenaZastupujuceho_PoPotvrdeniHeslaPouzivatela()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno)
+                         p.NaplnOpravnenia()
+                         p.VytvorSkupinuSPouzivatelom("Obchod", "Jana", "jh")
+                         p.RegistrujSystemoveOkna()
+                         Try
+                             Dim grid = p.OtvorZMenu(Of GridUzivatel)(okno, "BarSYSTEMSystemUzivatelia")
+                             Dim panel = Prvok(Of uPanelGridUzivatel)(grid, "uPanelGridUzivatelia")
+                             p.ZamerajRiadok(panel, Function(r) CType(r, tUzivatel).LoginMeno = "Jana")
+                             Using KedSaOtvori(Of EditZmenaZastupujuceho)(
+                                 Sub(f)
+                                     Dim zastupca = Prvok(Of DevExpress.XtraEditors.LookUpEdit)(f, "BLookUpEditXnoZatupujuci")
+                                     zastupca.EditValue = CType(zastupca.Properties.DataSource, IEnumerable).Cast(Of tUzivatel)().First(Function(u) u.LoginMeno = "Administrátor")
+                                     Prvok(Of Button)(f, "BSimpleButtonZmenitZastupujuceho").PerformClick()
+                                 End Sub)
+                                 p.ObsluzFormu(Of LoginFormDP)(Sub() p.TlacidloPanela(panel, "BarButtonItemZmenaZastupujuceho").PerformClick(),
+                                                               Sub(f)
+                                                                   Prvok(Of DevExpress.XtraEditors.BaseEdit)(f, "BTextEditZadaneHeslo").EditValue = "jh"
+                                                                   Prvok(Of Button)(f, "BSimpleButtonPrihlasit").PerformClick()
+                                                               End Sub)
+                             End Using
+                         Finally
+                             p.OdregistrujSystemoveOkna()
+                         End Try
+                     End Sub)
+            Using uow As New UnitOfWorkSun(p.AppData)
+                Dim jana = uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", "Jana"))
+                Assert.True(Zastupovanie.JeZastupovanyInymUzivatelom(jana))
+                Assert.Equal("Administrátor", jana.Zastupujuci.LoginMeno)
+            End Using
+        End Using
+    End Sub
 End Class
