@@ -188,4 +188,41 @@ Public Class UzivateliaOpravneniaTesty
             End Using
         End Using
     End Sub
+
+    ''' <summary>
+    ''' A user whose group lacks ZmenaZastupovania is refused (with a warning) the change of another user's stand-in,
+    ''' may change his own, and is allowed the other's once his group gets the right.
+    ''' </summary>
+    <Fact>
+    Public Sub ZmenaZastupujuceho_BezOpravneniaOdmietnuta()
+        Using p As New ShellProstredie()
+            Dim vysledky As New List(Of Boolean)
+            p.Spusti(Sub(okno)
+                         p.NaplnOpravnenia()
+                         Dim admin = p.AppData.AktualnyUzivatel
+                         Dim uow As New UnitOfWorkSun(p.AppData)
+                         p.VytvorSkupinuSPouzivatelom("Obchod", "Jana")
+                         Dim jana = uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", "Jana"))
+                         Dim spravca = uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("Oid = ?", admin.Oid))
+                         ' Jana logged in: her rights are read as a login reads them.
+                         p.AppData.AktualnyUzivatel = jana
+                         p.AppData.NacitajOpravnenieAktualnehoUzivatela(True)
+                         Try
+                             vysledky.Add(New Zastupovanie(p.AppWin).PreverOpravnenieNaZmenuZastupujuceho(spravca))
+                             vysledky.Add(New Zastupovanie(p.AppWin).PreverOpravnenieNaZmenuZastupujuceho(jana))
+                             Dim obchod = CType(jana.Skupina, tUzivatelSkupina)
+                             Opravnenie.NajdiOpravnenie(obchod, "ZmenaZastupovania").Pristup = ePristup.Povolené
+                             uow.CommitChanges()
+                             p.AppData.NacitajOpravnenieAktualnehoUzivatela(True)
+                             vysledky.Add(New Zastupovanie(p.AppWin).PreverOpravnenieNaZmenuZastupujuceho(spravca))
+                         Finally
+                             p.AppData.AktualnyUzivatel = admin
+                             p.AppData.NacitajOpravnenieAktualnehoUzivatela(True)
+                             uow.Dispose()
+                         End Try
+                     End Sub)
+            Assert.Equal({False, True, True}, vysledky.ToArray())
+            Assert.Contains(p.Hlasky, Function(h) h.Contains("Nemáte oprávnenie zmeniť zastupujúceho"))
+        End Using
+    End Sub
 End Class
