@@ -38,9 +38,8 @@ Public Class EditExternyPristup
         BTextEditPocetPouziti.Properties.ReadOnly = True
         Me.Controls.Add(riadky)
         riadky.BringToFront()
-    End Sub
-
-    Public Overrides Sub FormLoad()
+        ' Bound while the form is being made, as the framework's edit forms bind (a loaded form's editor would
+        ' push its empty value back at once).
         BindXpoTextEdit(BTextEditMeno, "Meno")
         BindXpoTextEdit(BTextEditEmail, "Email")
         BindXpoTextEdit(BTextEditHeslo, "HesloExt")
