@@ -1,14 +1,14 @@
 ''' <summary>Test helpers for users, groups and rights: the System menu's windows as the program registers them.</summary>
 Partial Public NotInheritable Class ShellProstredie
 
-    Private Shared ReadOnly systemoveOkna As String() = {"BarSYSTEMSystemUzivatelia", "BarSYSTEMSystemSkupiny", "BarButtonItemWebIDX"}
+    Private Shared ReadOnly systemoveOkna As String() = {"BarSYSTEMSystemUzivatelia", "BarSYSTEMSystemSkupiny", "BarButtonItemWebID"}
 
     ''' <summary>Registers the System menu's users, groups and external access windows in bMDIMain.Okna as the program's main window does on its start.</summary>
     Public Sub RegistrujSystemoveOkna()
         OdregistrujSystemoveOkna()
         bMDIMain.Okna.Add("BarSYSTEMSystemUzivatelia", New bMDIMain.Okno(GetType(GridUzivatel), "Používatelia", Nothing, "-", Nothing, Nothing, Nothing))
         bMDIMain.Okna.Add("BarSYSTEMSystemSkupiny", New bMDIMain.Okno(GetType(GridUzivatelSkupina), "Skupiny používateľov", Nothing, "-", Nothing, Nothing, Nothing))
-        bMDIMain.Okna.Add("BarButtonItemWebIDX", New bMDIMain.Okno(GetType(GridExternyPristup), "Externé prístupy", Nothing, "ESW", Nothing, Nothing, Nothing))
+        bMDIMain.Okna.Add("BarButtonItemWebID", New bMDIMain.Okno(GetType(GridExternyPristup), "Externé prístupy", Nothing, "-", Nothing, Nothing, Nothing))
     End Sub
 
     Public Sub OdregistrujSystemoveOkna()
@@ -19,7 +19,7 @@ Partial Public NotInheritable Class ShellProstredie
 
     ''' <summary>An item of the main window's System menu by its designer name.</summary>
     Public Function PolozkaSystemu(okno As bMDIMain, meno As String) As DevExpress.XtraBars.BarItem
-        Return okno.BarSYSTEMSystem.ItemLinks.Cast(Of DevExpress.XtraBars.BarItemLink)().Select(Function(l) l.Item).First(Function(i) i.Name = meno)
+        Return okno.BarManagerMdi.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(i) i.Name = meno)
     End Function
 
     ''' <summary>The form of type T that the main window shows in one of its tabs (its control realized).</summary>

@@ -225,4 +225,68 @@ Public Class UzivateliaOpravneniaTesty
             Assert.Contains(p.Hlasky, Function(h) h.Contains("Nemáte oprávnenie zmeniť zastupujúceho"))
         End Using
     End Sub
+
+    ''' <summary>The external accesses (System > web access) open in GridExternyPristup; New saves the outside user's access.</summary>
+    <Fact>
+    Public Sub ExternyPristup_NovyUlozi()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno)
+                         p.NaplnOpravnenia()
+                         p.RegistrujSystemoveOkna()
+                         Try
+                             p.AppData.NastaveniaFw.Uzivatel.ModalneEditFormy = True
+                             Dim grid = p.OtvorZMenu(Of GridExternyPristup)(okno, "BarButtonItemWebID")
+                             Dim panel = Prvok(Of uPanelGrid)(grid, "UPanelGridHS")
+                             p.ObsluzFormu(Of EditExternyPristup)(Sub() p.TlacidloPanela(panel, "BarButtonItemNovy").PerformClick(),
+                                                                  Sub(f)
+                                                                      f.BTextEditMeno.EditValue = "Partner"
+                                                                      f.BTextEditEmail.EditValue = "partner@example.sk"
+                                                                      f.BTextEditHeslo.EditValue = "ph"
+                                                                      f.BCheckEditTrvaly.EditValue = True
+                                                                      f.BarButtonItemUlozZavri.PerformClick()
+                                                                  End Sub)
+                         Finally
+                             p.OdregistrujSystemoveOkna()
+                         End Try
+                     End Sub)
+            Using uow As New UnitOfWorkSun(p.AppData)
+                Dim pristup = uow.FindObject(Of tExternyPristup)(CriteriaOperator.Parse("Meno = ?", "Partner"))
+                Assert.NotNull(pristup)
+                Assert.Equal("partner@example.sk", pristup.Email)
+                Assert.Equal("ph", pristup.HesloExt)
+                Assert.True(pristup.Trvaly)
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>In Users, the web access of a user (ExternyPristupHeslo) stores his web name and password.</summary>
+    <Fact>
+    Public Sub WebPristupPouzivatela_UloziMenoAHeslo()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno)
+                         p.NaplnOpravnenia()
+                         p.VytvorSkupinuSPouzivatelom("Obchod", "Jana")
+                         p.RegistrujSystemoveOkna()
+                         Try
+                             Dim grid = p.OtvorZMenu(Of GridUzivatel)(okno, "BarSYSTEMSystemUzivatelia")
+                             Dim panel = Prvok(Of uPanelGridUzivatel)(grid, "uPanelGridUzivatelia")
+                             p.ZamerajRiadok(panel, Function(r) CType(r, tUzivatel).LoginMeno = "Jana")
+                             p.ObsluzFormu(Of ExternyPristupHeslo)(Sub() p.TlacidloPanela(panel, "BarButtonItemWebUdaje").PerformClick(),
+                                                                   Sub(f)
+                                                                       Prvok(Of DevExpress.XtraEditors.BaseEdit)(f, "BTextEditMenoUzi").EditValue = "jana.web"
+                                                                       Prvok(Of DevExpress.XtraEditors.BaseEdit)(f, "BTextEditHesUzi").EditValue = "wh"
+                                                                       f.ValidateChildren()
+                                                                       Prvok(Of Button)(f, "BSimpleButtonAktivacia14").PerformClick()
+                                                                   End Sub)
+                         Finally
+                             p.OdregistrujSystemoveOkna()
+                         End Try
+                     End Sub)
+            Using uow As New UnitOfWorkSun(p.AppData)
+                Dim jana = uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", "Jana"))
+                Assert.Equal("jana.web", jana.WebMeno)
+                Assert.Equal("wh", jana.WebHeslo)
+            End Using
+        End Using
+    End Sub
 End Class
