@@ -305,6 +305,8 @@ Public Class GlobalData
         If TypeOf DataCollection Is System.ComponentModel.IListSource AndAlso Not TypeOf DataCollection Is System.Collections.IList Then
             Return GetCollectionObjectType(DirectCast(DataCollection, System.ComponentModel.IListSource).GetList())
         End If
+        ' The rows of a table (a BI overview's DataTable) are of no object class.
+        If TypeOf DataCollection Is System.Data.DataView Then Return Nothing
         Dim typ As Type = System.Windows.Forms.ListBindingHelper.GetListItemType(DataCollection)
         If typ Is Nothing OrElse typ Is GetType(Object) Then
             For Each o In TryCast(DataCollection, System.Collections.IEnumerable)
