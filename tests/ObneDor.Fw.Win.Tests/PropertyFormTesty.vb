@@ -10,26 +10,28 @@ Public Class PropertyFormTesty
     <Fact>
     Public Sub PropertyFormSun_VlastnostiAVnorenaForma()
         Using p As New ShellProstredie()
-            Dim tlacidlo As New Button With {.Name = "cmdUlozit", .Text = "Uložiť"}
-            Using f As New PropertyFormSun(p.AppWin, tlacidlo)
-                f.Show()
-                Dim grid = Prvok(Of DevExpress.XtraVerticalGrid.PropertyGridControl)(f, "propertyGridControl1")
-                Assert.Same(tlacidlo, grid.SelectedObject)
-                Assert.EndsWith(" - Button", f.Text)
-                Assert.NotNull(grid.Rows.GetRowByFieldName("Text"))
-                Assert.NotNull(grid.Rows.GetRowByFieldName("UnboundInt"))
+            p.Spusti(Sub(okno)
+                         Dim tlacidlo As New Button With {.Name = "cmdUlozit", .Text = "Uložiť"}
+                         Using f As New PropertyFormSun(p.AppWin, tlacidlo)
+                             f.Show()
+                             Dim grid = Prvok(Of DevExpress.XtraVerticalGrid.PropertyGridControl)(f, "propertyGridControl1")
+                             Assert.Same(tlacidlo, grid.SelectedObject)
+                             Assert.EndsWith(" - Button", f.Text)
+                             Assert.NotNull(grid.Rows.GetRowByFieldName("Text"))
+                             Assert.NotNull(grid.Rows.GetRowByFieldName("UnboundInt"))
 
-                Dim stlac = GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance)
-                stlac.Invoke(f, {New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.P)})
-                Dim druha = Application.OpenForms.OfType(Of PropertyFormSun)().Single(Function(x) x IsNot f)
-                Try
-                    Assert.Same(grid, Prvok(Of DevExpress.XtraVerticalGrid.PropertyGridControl)(druha, "propertyGridControl1").SelectedObject)
-                    stlac.Invoke(druha, {New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.P)})
-                    Assert.Equal(2, Application.OpenForms.OfType(Of PropertyFormSun)().Count())
-                Finally
-                    druha.Close()
-                End Try
-            End Using
+                             Dim stlac = GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance)
+                             stlac.Invoke(f, {New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.P)})
+                             Dim druha = Application.OpenForms.OfType(Of PropertyFormSun)().Single(Function(x) x IsNot f)
+                             Try
+                                 Assert.Same(grid, Prvok(Of DevExpress.XtraVerticalGrid.PropertyGridControl)(druha, "propertyGridControl1").SelectedObject)
+                                 stlac.Invoke(druha, {New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.P)})
+                                 Assert.Equal(2, Application.OpenForms.OfType(Of PropertyFormSun)().Count())
+                             Finally
+                                 druha.Close()
+                             End Try
+                         End Using
+                     End Sub)
         End Using
     End Sub
 End Class
