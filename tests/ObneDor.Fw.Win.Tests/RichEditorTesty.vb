@@ -7,50 +7,45 @@ Public Class RichEditorTesty
 
     Private Const List As String = "{\rtf1\ansi\deff0{\fonttbl{\f0 Arial;}}\pard V\'e1\u382?en\'fd \'abLoginMeno\'bb,\par Text listu.}"
 
-    <Fact(Skip:="Open: the rich editor does not reach its save on closing under this run yet")>
+    <Fact>
     Public Sub OtvoriUpraviAZatvorenimUlozRtf()
         Using p As New ShellProstredie()
             Dim subor As String = Path.Combine(p.Adresar, "List.rtf")
             File.WriteAllText(subor, List, Text.Encoding.ASCII)
-            Dim otazky As New List(Of String)
-            DevExpress.XtraEditors.XtraMessageBox.Answer = Function(text, caption, buttons)
-                                                               otazky.Add(text)
-                                                               Return DialogResult.Yes
-                                                           End Function
-            Try
-                p.Spusti(Sub(okno)
-                             Dim zdroj As Object = Nothing
-                             Using f As New RichEditor(subor, p.AppData, False, zdroj)
-                                 f.Show()
-                                 Application.DoEvents()
-                                 Assert.Equal("List.rtf", f.Text)
-                                 Assert.Contains("Vážený «LoginMeno»", f.BRichEditControl1.Text)
-                                 f.BRichEditControl1.Select(f.BRichEditControl1.TextLength, 0)
-                                 f.BRichEditControl1.SelectedText = " Podpis: Ľubomír Šťastný"
-                                 f.Close()
-                             End Using
-                             Using f As New RichEditor(subor, p.AppData, False, zdroj)
-                                 f.Show()
-                                 Application.DoEvents()
-                                 Assert.Contains("Text listu. Podpis: Ľubomír Šťastný", f.BRichEditControl1.Text)
-                                 Assert.False(f.BRichEditControl1.Modified)
-                                 f.Close()
-                             End Using
-                         End Sub)
-            Finally
-                DevExpress.XtraEditors.XtraMessageBox.Answer = Nothing
-            End Try
-            ' Asked once: when the edited letter closed; the unchanged one closes without asking.
-            Assert.Single(otazky)
+            p.Spusti(Sub(okno)
+                         p.NaplnOpravnenia()
+                         Dim pred = p.Hlasky.Count
+                         Dim zdroj As Object = Nothing
+                         Using f As New RichEditor(subor, p.AppData, False, zdroj)
+                             f.Show()
+                             Application.DoEvents()
+                             Assert.Equal("List.rtf", f.Text)
+                             Assert.Contains("Vážený «LoginMeno»", f.BRichEditControl1.Text)
+                             f.BRichEditControl1.Select(f.BRichEditControl1.TextLength, 0)
+                             f.BRichEditControl1.SelectedText = " Podpis: Ľubomír Šťastný"
+                             f.Close()
+                         End Using
+                         Using f As New RichEditor(subor, p.AppData, False, zdroj)
+                             f.Show()
+                             Application.DoEvents()
+                             Assert.Contains("Text listu. Podpis: Ľubomír Šťastný", f.BRichEditControl1.Text)
+                             Assert.False(f.BRichEditControl1.Modified)
+                             f.Close()
+                         End Using
+                         ' Asked once: when the edited letter closed; the unchanged one closes without asking.
+                         Assert.Equal(pred + 1, p.Hlasky.Count)
+                     End Sub)
         End Using
     End Sub
 
-    <Fact(Skip:="Open: the rich editor test stops before the merged view under this run yet")>
+    <Fact>
     Public Sub ZlucenyPohlad_VyplniPoliaZoZaznamu_SablonaOstava()
         Using p As New ShellProstredie()
             Dim subor As String = Path.Combine(p.Adresar, "List.rtf")
             File.WriteAllText(subor, List, Text.Encoding.ASCII)
             p.Spusti(Sub(okno)
+                         p.NaplnOpravnenia()
+                         p.VytvorTabulky(GetType(tZoznamStlpcov), GetType(tStlpec))
                          Dim uzivatelia As New List(Of tUzivatel) From {p.AppData.AktualnyUzivatel}
                          Using f As New RichEditor(subor, p.AppData, False, uzivatelia)
                              f.ShowMerged = True
