@@ -46,6 +46,7 @@ Public Class frmReportPreview
 
         UPanelRpx.PrintControl1.PrintingSystem = _link.PrintingSystem
         Me.AplikaciaWin = lAplikaciaWin
+        Me.AplikaciaData = lAplikaciaWin.AplikaciaData
         UPanelRpx.NazovPracovnehoPrvku = nazovGridu
         NadradeneOkno = ""
         LayNew.oAplikaciaData = lAplikaciaWin.AplikaciaData
