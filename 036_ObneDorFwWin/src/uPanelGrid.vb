@@ -114,7 +114,7 @@ Partial Public Class uPanelGrid
     Public SplitContainerControl1 As DevExpress.XtraEditors.SplitContainerControl
     Public SplitterPosition As Integer
     Public GridColumnVersion As String
-    Public ToolbarVyberPrvky As List(Of ToolbarHelper)
+    Public ToolbarVyberPrvky As New List(Of ToolbarHelper)
     Public PrvyKratNacitavamRozlozenie As Boolean
     Public XmlNastavenieFileName As String
     Public VybranyObject As XPObjectObneDor
@@ -123,7 +123,7 @@ Partial Public Class uPanelGrid
     ''' </summary>
     Public VybranyObjectMulti As XPCollectionSun
     Public ColSpecialnePreTlac As XPCollectionSunDisplay
-    Public Data As uPanelGridData
+    Public Data As New uPanelGridData(Me)
     Public Rezim As ePanelRezim
     Public EditForm As System.Type
     Public AktualnyDrop As DropType
@@ -133,7 +133,7 @@ Partial Public Class uPanelGrid
     Public DetailMember As String
     Public detailFilter As CriteriaOperator
     Public AktualnyRiadok As Object
-    Public ChildPanels As List(Of bPanelData)
+    Public ChildPanels As New List(Of bPanelData)
     Friend SetGridStyles As Boolean
     Public ZakazEdit As Boolean
     Public AnotherAddEditHandler As Boolean
@@ -167,7 +167,7 @@ Partial Public Class uPanelGrid
     ''' tuned at run time.
     ''' </summary>
     Private Const RefreshTimerInterval As Integer = 250
-    Public FormatConditionsList As List(Of bStyleFormatConditionStatic)
+    Public FormatConditionsList As New List(Of bStyleFormatConditionStatic)
     Public oSunMapaGridHelper As SunMapaGridHelper
     Public ChildpanelOznacovanieVX As Boolean
     Private _dataSource As Object
@@ -292,9 +292,9 @@ Partial Public Class uPanelGrid
     Public ZablokujRightClickMenuNaHlavicke As Boolean
     ''' <summary>
     ''' A Tuple cannot be changed after creation, so altering either value means assigning a new
-    ''' tuple. The field starts as Nothing, so Item1 and Item2 can only be read after a null check.
+    ''' tuple. The field starts as (False, ""): the type name goes into the column file's name.
     ''' </summary>
-    Public NedavajTypObjektuDoNazvuDCSuboru As Tuple(Of Boolean, String)
+    Public NedavajTypObjektuDoNazvuDCSuboru As Tuple(Of Boolean, String) = Tuple.Create(False, "")
     Public NerobSelectedRow As Boolean
     Private UzBolVymazCommit As Boolean
     Public NechcemEditEnter As Boolean
