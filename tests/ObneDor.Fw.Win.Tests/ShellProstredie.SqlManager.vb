@@ -39,7 +39,7 @@ Public NotInheritable Class SqlManagerOkno
         Do
             Application.DoEvents()
             If podmienka() Then Exit Do
-            Assert.True(DateTime.Now < koniec, "the SQL manager did not finish in time")
+            Assert.True(DateTime.Now < koniec, "the SQL manager did not finish in time; messages: " & String.Join(" | ", Hlasky))
             Thread.Sleep(20)
         Loop
     End Sub
@@ -112,10 +112,13 @@ Public NotInheritable Class SqlManagerOkno
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
-            If Not Okno.IsDisposed Then
-                Okno.Close()
-                Cakaj(Function() Okno.IsDisposed)
-            End If
+            ' A close is refused while work still runs (the user is told to wait): it is asked again.
+            Dim poslednyPokus = DateTime.MinValue
+            Cakaj(Function()
+                      If Okno.IsDisposed Then Return True
+                      If (DateTime.Now - poslednyPokus).TotalMilliseconds > 500 Then poslednyPokus = DateTime.Now : Okno.Close()
+                      Return False
+                  End Function)
         Finally
             DevExpress.XtraEditors.XtraMessageBox.Answer = Nothing
             Systemove.VyvojarskyMod = povodnyMod

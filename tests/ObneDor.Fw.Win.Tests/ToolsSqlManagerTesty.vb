@@ -38,7 +38,7 @@ Public Class ToolsSqlManagerTesty
     End Sub
 
     ''' <summary>Two people in a table of the environment's database, written through the manager's tab.</summary>
-    Private Const Osoby As String = "CREATE TABLE osoba (id INTEGER PRIMARY KEY, meno TEXT);" & vbLf & "INSERT INTO osoba (meno) VALUES ('Jano'), ('Fero');"
+    Private Const Osoby As String = "CREATE TABLE osoba (id INTEGER PRIMARY KEY, meno TEXT);" & vbLf & "INSERT INTO osoba (id, meno) VALUES (1, 'Jano'), (2, 'Fero');"
 
     Private Shared Function Prostredie(p As ShellProstredie) As ShellProstredie
         Dim sprava As New SpravaDatovehoProstredia(p.AppWin)
@@ -275,6 +275,54 @@ Public Class ToolsSqlManagerTesty
                 m.Editor.VratitUpravu(True)
                 Assert.Equal("-- SELECT priezvisko FROM osoba WHERE priezvisko = 'select'", m.Editor.Sql)
             End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' On a MariaDB environment the backup is the SQL dump: the dialog lists the database's objects and the
+    ''' script written creates the tables and inserts their rows.
+    ''' </summary>
+    <Fact(Skip:="Open: on a MariaDB environment tUzivatelBase gets no column for tUzivatel's members (ParentTable inheritance; no Skupina column), so the user's group is Nothing and closing the dump dialog stops in LayFormulara.JeMozneUkladatRozlozenie")>
+    Public Sub SqlManager_MariaDb_DumpZapiseTabulky()
+        Using server = ServerDatabazy.MariaDb(), p As New ShellProstredie()
+            ' The environment record names the server, as the user enters it; the application opens it and logs in.
+            Dim dp = DevExpress.Xpo.DB.SQLiteConnectionProvider.GetConnectionString(Path.Combine(p.Adresar, "DatoveProstredia.db"))
+            Dim appDP As New AplikaciaData(eAplikaciaTyp.Data, New SpolocneAppData())
+            appDP.NastavDefaultDataLayerSun(dp, DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)
+            Dim uowDP As New UnitOfWorkSun(appDP)
+            Dim zaznam As New tDatoveProstredie(uowDP) With {.Nazov = "Firma", .XpoProvider = eXPOProviders.MySQL, .Server = "127.0.0.1", .Databaza = "firma",
+                .DbUzivatel = "root", .DbHeslo = "", .DalsieNastavenie = $"port={server.Port}"}
+            uowDP.CommitChanges()
+            p.AppData.AktualneDatoveProstredie = zaznam
+            p.AppData.AktualneSDatoveProstredie.ConnectionStringPreDatoveProstredie = dp
+            p.AppData.SpolocneAppData.ConnectStringSun = ConnectionSun.DajConnectionString(zaznam)
+            p.AppData.NastavDefaultDataLayerSun(p.AppData.SpolocneAppData.ConnectStringSun, DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)
+            ' A new environment's first data (the administrators' group and users), as the environments' manager makes it.
+            Inicializacia.DataVytvor(p.AppData)
+            p.AppData.AktualnyUzivatel = Inicializacia.VratUzivatelPodlaLoginMena(New UnitOfWorkSun(p.AppData), "Administrátor")
+
+            Dim subor = Path.Combine(p.Adresar, "firma.sql")
+            Dim objekty As New List(Of String)
+            Using m As New SqlManagerOkno(p)
+                Assert.Null(m.Spusti(Osoby).Chyba)
+                Using KedSaOtvori(Of SqlManager.SqlDumpDialog)(Sub(f)
+                                                                   Dim strom = Prvok(Of TreeView)(f, "Objekty")
+                                                                   objekty.AddRange(strom.Nodes.Cast(Of TreeNode)().SelectMany(Function(n) n.Nodes.Cast(Of TreeNode)()).Select(Function(n) n.Text))
+                                                                   Prvok(Of Control)(f, "Cesta").Text = subor
+                                                                   Prvok(Of Button)(f, "btnExport").PerformClick()
+                                                                   ' A refused export leaves the dialog open (its reason is in Hlasky).
+                                                                   If f.Visible Then f.Close()
+                                                               End Sub)
+                    m.Klikni("MenuZaloha")
+                    m.Cakaj(Function() File.Exists(subor) AndAlso Not m.Dokument.Bezi OrElse m.Hlasky.Count > 0)
+                End Using
+                Assert.Empty(m.Hlasky)
+            End Using
+            Assert.Contains("osoba", objekty)
+            Assert.Contains("tUzivatelBase", objekty)
+            Dim dump = File.ReadAllText(subor)
+            Assert.Contains("CREATE TABLE `osoba`", dump)
+            Assert.Contains("INSERT INTO `osoba` (`id`,`meno`) VALUES (1,'Jano')," & vbCrLf & "(2,'Fero');", dump)
         End Using
     End Sub
 End Class
