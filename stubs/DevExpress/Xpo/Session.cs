@@ -97,7 +97,7 @@ namespace DevExpress.Xpo
     public abstract partial class BaseDataLayer : IDataLayer, ICommandChannel
     {
         readonly HashSet<string> updated = new HashSet<string>();
-        protected BaseDataLayer(XPDictionary dictionary, IDataStore provider) { Dictionary = dictionary ?? XpoDefault.GetDictionary(); ConnectionProvider = provider; }
+        protected BaseDataLayer(XPDictionary dictionary, IDataStore provider) { Dictionary = dictionary ?? XpoDefault.GetDictionary(); ConnectionProvider = provider; Pouzi(provider, 1); }
         public XPDictionary Dictionary { get; }
         public IDataStore ConnectionProvider { get; }
         public IDbConnection Connection => (ConnectionProvider as ISqlDataStore)?.Connection;
@@ -131,7 +131,7 @@ namespace DevExpress.Xpo
             if (ConnectionProvider is ICommandChannel ch) return ch.Do(command, args);
             throw new NotSupportedException("The data store does not take commands: " + command);
         }
-        public virtual void Dispose() { (ConnectionProvider as IDisposable)?.Dispose(); }
+        public virtual void Dispose() { if (Uvolni()) (ConnectionProvider as IDisposable)?.Dispose(); }
     }
     public partial class SimpleDataLayer : BaseDataLayer
     {
