@@ -16,6 +16,14 @@ Public NotInheritable Class SqlManagerOkno
     Private ReadOnly povodneData As String
 
     Public Sub New(p As ShellProstredie, Optional sql As String = Nothing)
+        Me.New(p, Sub()
+                      Dim m As New SqlManager(p.AppWin) With {.SqlNaOtvorenie = sql}
+                      m.Show()
+                  End Sub)
+    End Sub
+
+    ''' <summary>The manager that otvor opens (as a user's click in the program does).</summary>
+    Public Sub New(p As ShellProstredie, otvor As Action)
         povodnyMod = Systemove.VyvojarskyMod
         povodneData = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
         povodnyKontext = SynchronizationContext.Current
@@ -27,8 +35,8 @@ Public NotInheritable Class SqlManagerOkno
                                                            Hlasky.Add(text)
                                                            Return If(buttons = MessageBoxButtons.OK, DialogResult.OK, DialogResult.Yes)
                                                        End Function
-        Okno = New SqlManager(p.AppWin) With {.SqlNaOtvorenie = sql}
-        Okno.Show()
+        otvor()
+        Okno = Application.OpenForms.OfType(Of SqlManager)().Last()
         ' Loaded: the object tree lists the database's tables.
         Cakaj(Function() Strom.Nodes.Count > 0)
     End Sub

@@ -325,4 +325,36 @@ Public Class ToolsSqlManagerTesty
             Assert.Contains("INSERT INTO `osoba` (`id`,`meno`) VALUES (1,'Jano')," & vbCrLf & "(2,'Fero');", dump)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' From a grid panel (the code list of regions) "Execute SQL query" opens the manager with the SQL of the
+    ''' grid's records; run, it lists the regions stored.
+    ''' </summary>
+    <Fact>
+    Public Sub SqlManager_ZGridu_SqlZaznamovGridu()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            Using uow As New UnitOfWorkSun(p.AppData)
+                Dim k1 As New tKraj(uow) With {.Kraj = "Bratislavský", .KrajKod = "BA"}
+                Dim k2 As New tKraj(uow) With {.Kraj = "Košický", .KrajKod = "KE"}
+                uow.CommitChanges()
+            End Using
+            Dim sql As String = Nothing
+            Dim kraje As New List(Of String)
+            Using KedSaOtvori(Of frmVyberZGridu)(
+                Sub(f)
+                    Dim panel = Prvok(Of uPanelGrid)(f, "UPanelGridVyber")
+                    Using m As New SqlManagerOkno(p, Sub() panel.BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = "BarButtonItemExecuteSqlQuery").PerformClick())
+                        sql = m.Editor.Sql
+                        Dim v = m.Spusti(sql)
+                        If v.Chyba Is Nothing Then kraje.AddRange(v.Tabulky(0).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Kraj"))))
+                    End Using
+                    f.Close()
+                End Sub)
+                AplikaciaWin.ZobrazGridZaTypTabuly(p.AppWin, GetType(tKraj), EditMod.Oprava)
+            End Using
+            Assert.Contains("tKraj", sql)
+            Assert.Equal({"Bratislavský", "Košický"}, kraje.OrderBy(Function(x) x).ToArray())
+        End Using
+    End Sub
 End Class
