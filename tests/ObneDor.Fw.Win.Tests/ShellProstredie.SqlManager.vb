@@ -16,6 +16,14 @@ Public NotInheritable Class SqlManagerOkno
     Private ReadOnly povodneData As String
 
     Public Sub New(p As ShellProstredie, Optional sql As String = Nothing)
+        Me.New(p, Sub()
+                      Dim m As New SqlManager(p.AppWin) With {.SqlNaOtvorenie = sql}
+                      m.Show()
+                  End Sub)
+    End Sub
+
+    ''' <summary>The manager that otvor opens (as a user's click in the program does).</summary>
+    Public Sub New(p As ShellProstredie, otvor As Action)
         povodnyMod = Systemove.VyvojarskyMod
         povodneData = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
         povodnyKontext = SynchronizationContext.Current
@@ -27,8 +35,8 @@ Public NotInheritable Class SqlManagerOkno
                                                            Hlasky.Add(text)
                                                            Return If(buttons = MessageBoxButtons.OK, DialogResult.OK, DialogResult.Yes)
                                                        End Function
-        Okno = New SqlManager(p.AppWin) With {.SqlNaOtvorenie = sql}
-        Okno.Show()
+        otvor()
+        Okno = Application.OpenForms.OfType(Of SqlManager)().Last()
         ' Loaded: the object tree lists the database's tables.
         Cakaj(Function() Strom.Nodes.Count > 0)
     End Sub
@@ -39,7 +47,7 @@ Public NotInheritable Class SqlManagerOkno
         Do
             Application.DoEvents()
             If podmienka() Then Exit Do
-            Assert.True(DateTime.Now < koniec, "the SQL manager did not finish in time")
+            Assert.True(DateTime.Now < koniec, "the SQL manager did not finish in time; messages: " & String.Join(" | ", Hlasky))
             Thread.Sleep(20)
         Loop
     End Sub
@@ -112,10 +120,13 @@ Public NotInheritable Class SqlManagerOkno
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
-            If Not Okno.IsDisposed Then
-                Okno.Close()
-                Cakaj(Function() Okno.IsDisposed)
-            End If
+            ' A close is refused while work still runs (the user is told to wait): it is asked again.
+            Dim poslednyPokus = DateTime.MinValue
+            Cakaj(Function()
+                      If Okno.IsDisposed Then Return True
+                      If (DateTime.Now - poslednyPokus).TotalMilliseconds > 500 Then poslednyPokus = DateTime.Now : Okno.Close()
+                      Return False
+                  End Function)
         Finally
             DevExpress.XtraEditors.XtraMessageBox.Answer = Nothing
             Systemove.VyvojarskyMod = povodnyMod
