@@ -84,4 +84,79 @@ Public Class MobilneTesty
             Assert.Equal("/srv/EcoSunWcf", app.WcfAddress)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The device's form (opened as the app form's device grid opens it): a device the service has just registered
+    ''' shows as new once (the mark is cleared and stored); its test message goes to the push service (a stand-in on
+    ''' 127.0.0.1, the service address set to it) under the app's key and reaches the device; a device the service
+    ''' does not know gets the warning.
+    ''' </summary>
+    <Fact>
+    Public Sub EditMobilneZariadenie_NoveZariadenieATestovaciaSprava()
+        Using p As New ShellProstredie(), push As New PushNotifyStandIn.PushServer()
+            p.PrihlasSTabulkami(TabulkyMobil)
+            Dim zar = Registruj(p)
+            zar.JeNoveZariadenie = True
+            zar.Session.Save(zar)
+            CType(zar.Session, UnitOfWorkSun).CommitChanges()
+            push.Registruj("kluc-1", "reg-1")
+            Dim povodna = SendMobilNotify.AdresaSluzby
+            SendMobilNotify.AdresaSluzby = push.Url
+            Dim hlasky As New List(Of String), nove As Boolean = False
+            DevExpress.XtraEditors.XtraMessageBox.Answer = Function(text, caption, buttons)
+                                                               hlasky.Add(text)
+                                                               Return DialogResult.OK
+                                                           End Function
+            Try
+                Dim posli = Sub(f As EditMobilneZariadenie, text As String)
+                                Dim pocet = hlasky.Count
+                                ' The message box is on the layout's second tab.
+                                Dim taby = CType(Prvok(Of DevExpress.XtraLayout.LayoutControl)(f, "BLayoutControl1").Root.AllItems().First(Function(i) i.Name = "TabbedControlGroup1"), DevExpress.XtraLayout.TabbedGroup)
+                                taby.SelectedTabPage = taby.TabPages.First(Function(g) g.Name = "LayoutControlGroup4")
+                                Application.DoEvents()
+                                Prvok(Of bTextEdit)(f, "BTextEdit2").Text = text
+                                Prvok(Of bSimpleButton)(f, "BSimpleButton1").PerformClick()
+                                Dim koniec = DateTime.Now.AddSeconds(20)
+                                While hlasky.Count = pocet AndAlso DateTime.Now < koniec
+                                    Application.DoEvents()
+                                    Threading.Thread.Sleep(20)
+                                End While
+                            End Sub
+                Using KedSaOtvori(Of EditMobilneZariadenie)(
+                    Sub(f)
+                        nove = Prvok(Of bCheckEdit)(f, "BCheckEdit1").Checked
+                        posli(f, "Servis o 10:00")
+                        f.Close()
+                    End Sub)
+                    Dim edp As New EditDetailParametre With {.AplikaciaWin = p.AppWin, .Commit = True, .EditMod = EditMod.Oprava, .EditObject = zar}
+                    Dim okno As New EditMobilneZariadenie(edp)
+                    okno.ShowDialog()
+                End Using
+                Assert.True(nove)
+                Assert.False(New UnitOfWorkSun(p.AppData).GetObjectByKey(Of tMobilneZariadenia)(zar.Oid).JeNoveZariadenie)
+                Assert.Equal({"Správa bola odoslaná do zariadenia."}, hlasky)
+                Assert.Contains("Servis o 10:00", Assert.Single(push.Prijate("reg-1")))
+
+                ' A device the service does not know: the message is refused and the user warned.
+                Using uow As New UnitOfWorkSun(p.AppData)
+                    uow.GetObjectByKey(Of tMobilneZariadenia)(zar.Oid).GcmRegistrationId = "reg-neznama"
+                    uow.CommitChanges()
+                End Using
+                hlasky.Clear()
+                Using KedSaOtvori(Of EditMobilneZariadenie)(
+                    Sub(f)
+                        posli(f, "Druha")
+                        f.Close()
+                    End Sub)
+                    Dim okno As New EditMobilneZariadenie(New EditDetailParametre With {.AplikaciaWin = p.AppWin, .Commit = True, .EditMod = EditMod.Oprava, .EditObject = New UnitOfWorkSun(p.AppData).GetObjectByKey(Of tMobilneZariadenia)(zar.Oid)})
+                    okno.ShowDialog()
+                End Using
+                Assert.StartsWith("Správu sa nepodarilo odoslať.", Assert.Single(hlasky))
+                Assert.Empty(push.Prijate("reg-neznama"))
+            Finally
+                DevExpress.XtraEditors.XtraMessageBox.Answer = Nothing
+                SendMobilNotify.AdresaSluzby = povodna
+            End Try
+        End Using
+    End Sub
 End Class
