@@ -355,7 +355,7 @@ namespace DevExpress.XtraBars
         public bool CaptionAlignment2 { get; set; }
         public HorzAlignment CaptionAlignment { get; set; }
         public bool CanOpenEdit { get; set; } = true;
-        public object EditValue { get => editValue; set { if (Equals(editValue, value)) return; editValue = value; foreach (var e in editors) if (!Equals(e.EditValue, value)) e.EditValue = value; EditValueChanged?.Invoke(this, EventArgs.Empty); } }
+        public object EditValue { get => editValue; set { if (Equals(editValue, value)) return; editValue = value; foreach (var e in editors) if (!Equals(e.EditValue, value)) e.SetEditValueFromItem(value); EditValueChanged?.Invoke(this, EventArgs.Empty); } }
         public event EventHandler EditValueChanged;
         public event EventHandler ShowingEditor2;
         public event EventHandler ShownEditor;
