@@ -179,7 +179,7 @@ Partial Public Class uPanelGrid
     ''' example, Contains(0, 0) fails because 0 &lt; 0 + 0 is false.
     ''' </summary>
     Private _loadFilterButtonRect As System.Drawing.Rectangle
-    Public RobLogikuprechadzamGrid As Boolean
+    Public RobLogikuprechadzamGrid As Boolean = True
     Private BolRefreshPodlaTimera As Boolean
     Public ZobrazovatHyperlinky As Boolean
     Private linkform As _frmEditDetail
