@@ -282,8 +282,8 @@ Partial Public Class uPanelGrid
     ''' One As clause covers both names, so both fields are SuperToolTip. The next declaration works
     ''' the same way for ToolTipTitleItem.
     ''' </summary>
-    Private SuperToolTipCriteria, SuperToolTipFixCriteria As SuperToolTip
-    Private ToolTipTitleItemCriteria, ToolTipTitleItemFixCriteria As ToolTipTitleItem
+    Private SuperToolTipCriteria As New SuperToolTip, SuperToolTipFixCriteria As New SuperToolTip
+    Private ToolTipTitleItemCriteria As New ToolTipTitleItem, ToolTipTitleItemFixCriteria As New ToolTipTitleItem
 
     Private _formatMnozstva As String
     Private _formatPredajCeny As String
