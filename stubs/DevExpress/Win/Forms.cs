@@ -50,7 +50,9 @@ namespace DevExpress.XtraEditors
     /// <summary>A push button: a Windows Forms Button.</summary>
     public partial class BaseButton : Button
     {
-        public BaseButton() { LookAndFeel = new LookAndFeel.UserLookAndFeel(this); }
+        public BaseButton() { LookAndFeel = new LookAndFeel.UserLookAndFeel(this); Painter = CreatePainter(); }
+        /// <summary>The painter the button made for itself when it was created (CreatePainter).</summary>
+        protected Drawing.BaseControlPainter Painter { get; }
         public LookAndFeel.UserLookAndFeel LookAndFeel { get; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public AppearanceObject AppearanceHovered { get; } = new AppearanceObject();
