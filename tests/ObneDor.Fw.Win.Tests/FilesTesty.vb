@@ -70,4 +70,37 @@ Public Class FilesTesty
             End Using
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The file transfer window as the UPS functions open it (a file and a kept FTP connection): a file that
+    ''' does not exist is refused with the reason and the window stays; the generated file then goes up to the
+    ''' partner's server (stand-in on this machine) and the window closes with OK.
+    ''' </summary>
+    <Fact>
+    Public Sub PrenosSuboruNaFtp_ChybajuciSuborOdmietne_ExistujuciNahra()
+        Using p As New ShellProstredie(), server As New FtpServerStandIn.FtpServer(Path.Combine(p.Adresar, "ftp"), "partner", "heslo")
+            Dim subor = Path.Combine(p.Adresar, "ups.txt")
+            File.WriteAllText(subor, "UPS;1;zásielka")
+            Dim vysledok As DialogResult
+            p.Spusti(Sub(okno)
+                         Dim pripojenie As New tPripojenieFTP(New UnitOfWorkSun(p.AppData)) With {.Nazov = "UPS", .Typ = PrenosFTP.eTypPripojenia.NET, .Server = "127.0.0.1", .Port = server.Port, .Uzivatel = "partner", .Heslo = "heslo", .Pasivne = True, .Adresar = ""}
+                         Using f As New SuborPrenosFTP(p.AppWin, okno, pripojenie, subor & ".chyba")
+                             Using KedSaOtvori(Of SuborPrenosFTP)(
+                                 Sub(okno2)
+                                     Assert.Equal("FTP: UPS (127.0.0.1)", okno2.Text)
+                                     Prvok(Of Button)(okno2, "BSimpleButtonOK").PerformClick()
+                                     Assert.True(okno2.Visible)
+                                     Prvok(Of DevExpress.XtraEditors.ButtonEdit)(okno2, "BButtonEditSubor").EditValue = subor
+                                     Prvok(Of Button)(okno2, "BSimpleButtonOK").PerformClick()
+                                 End Sub)
+                                 vysledok = f.ShowDialog()
+                             End Using
+                         End Using
+                     End Sub)
+            Assert.Equal(DialogResult.OK, vysledok)
+            Assert.Equal("UPS;1;zásielka", File.ReadAllText(Path.Combine(server.Root, "ups.txt")))
+            Assert.Contains(p.Hlasky, Function(h) h.Contains("ups.txt.chyba"))
+            Assert.Contains("FTP prenos bol úspešný.", p.Hlasky)
+        End Using
+    End Sub
 End Class
