@@ -11,7 +11,7 @@ Public Class BiExcelTesty
     Public Sub BiExcelHelper_ZosityKontingencnaTabulka()
         Using p As New ShellProstredie()
             p.Spusti(Sub(okno)
-                         p.NaplnOpravnenia()
+                         p.NaplnOpravneniaPrihlaseneho()
                          p.VytvorTabulky(GetType(tStlpec))
                          Using uow As New UnitOfWorkSun(p.AppData)
                              Dim stlpce As New XPCollection(Of tStlpec)(uow)

@@ -8,7 +8,7 @@ Public Class DashboardTesty
     Public Sub DashPreview_ZdrojPrehladuAUlozenieRozlozenia()
         Using p As New ShellProstredie()
             p.Spusti(Sub(okno)
-                         p.NaplnOpravnenia()
+                         p.NaplnOpravneniaPrihlaseneho()
                          Dim t As New DataTable("Predaj")
                          t.Columns.Add("Region", GetType(String))
                          t.Columns.Add("Suma", GetType(Decimal))

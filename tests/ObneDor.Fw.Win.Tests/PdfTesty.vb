@@ -20,7 +20,7 @@ Public Class PdfTesty
     Public Sub PdfPreview_ZluciPrilohyPodlaDatumu()
         Using p As New ShellProstredie()
             p.Spusti(Sub(okno)
-                         p.NaplnOpravnenia()
+                         p.NaplnOpravneniaPrihlaseneho()
                          p.VytvorTabulky(GetType(tPrilohaBase))
                          Using uow As New UnitOfWorkSun(p.AppData)
                              Dim neskorsia As New tPrilohaBase(uow) With {.NazovSuboru = "dodaci.pdf", .DatumPridania = Date.Today, .Data = Pdf("Dodaci list 7")}

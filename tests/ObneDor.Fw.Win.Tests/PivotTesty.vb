@@ -11,7 +11,7 @@ Public Class PivotTesty
         Using p As New ShellProstredie()
             p.Spusti(Sub(okno)
                          p.VytvorTabulky(GetType(tStlpec))
-                         p.NaplnOpravnenia()
+                         p.NaplnOpravneniaPrihlaseneho()
                      Using uow As New UnitOfWorkSun(p.AppData)
                          Dim stlpce As New XPCollection(Of tStlpec)(uow)
                          stlpce.Add(New tStlpec(uow) With {.StlpecSQL = "Suma", .GridCaptionSK = "Suma spolu", .TypPola = "System.Decimal", .FormatPola = "n2"})

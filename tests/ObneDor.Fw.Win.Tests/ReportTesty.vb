@@ -10,7 +10,7 @@ Public Class ReportTesty
     Public Sub ReportPreview_ZLinkuZobraziStranyZoznamu()
         Using p As New ShellProstredie()
             p.Spusti(Sub(okno)
-                         p.NaplnOpravnenia()
+                         p.NaplnOpravneniaPrihlaseneho()
                          Dim g As New DataGridView With {.Width = 600}
                          g.Columns.Add("Nazov", "Názov")
                          g.Columns.Add("Cena", "Cena")

@@ -13,7 +13,7 @@ Public Class RichEditorTesty
             Dim subor As String = Path.Combine(p.Adresar, "List.rtf")
             File.WriteAllText(subor, List, Text.Encoding.ASCII)
             p.Spusti(Sub(okno)
-                         p.NaplnOpravnenia()
+                         p.NaplnOpravneniaPrihlaseneho()
                          Dim pred = p.Hlasky.Count
                          Dim zdroj As Object = Nothing
                          Using f As New RichEditor(subor, p.AppData, False, zdroj)
@@ -44,7 +44,7 @@ Public Class RichEditorTesty
             Dim subor As String = Path.Combine(p.Adresar, "List.rtf")
             File.WriteAllText(subor, List, Text.Encoding.ASCII)
             p.Spusti(Sub(okno)
-                         p.NaplnOpravnenia()
+                         p.NaplnOpravneniaPrihlaseneho()
                          p.VytvorTabulky(GetType(tZoznamStlpcov), GetType(tStlpec))
                          Dim uzivatelia As New List(Of tUzivatel) From {p.AppData.AktualnyUzivatel}
                          Using f As New RichEditor(subor, p.AppData, False, uzivatelia)

@@ -15,7 +15,7 @@ Partial Public NotInheritable Class ShellProstredie
     ''' Fills the users' rights in the logged-in environment as the program's conversion does after it fills
     ''' its code lists (Konverzie.PoNaplnenieDatPoPoradi), and reads the current user's rights anew.
     ''' </summary>
-    Public Sub NaplnOpravnenia()
+    Public Sub NaplnOpravneniaPrihlaseneho()
         Using k As New Konverzie(AppData, EcoSpustit.LenNaplnanieOpravneni)
             k.PoNaplnenieDatPoPoradi(True)
         End Using
