@@ -50,7 +50,7 @@ Public Class FwDataTesty
         Using p As New Prostredie()
             Opravnenie.VytvorCiselnikZakladnychOpravneni(p.App)
             Using uow As New UnitOfWorkSun(p.App)
-                Dim skupina As New tUzivatelSkupina(uow) With {.LoginMeno = "Uctovnici", .TypUzivatel = eTypUzivatel.AdminSkupina}
+                Dim skupina As New tUzivatelSkupina(uow) With {.LoginMeno = "Uctovnici", .TypUzivatel = eTypUzivatel.UzivatelSkupinaUroven0}
                 ' As the group's edit form does for a new group.
                 Opravnenie.InicializujOpravneniaSolo(skupina, uow)
                 Dim u As New tUzivatel(uow) With {.LoginMeno = "eva", .Skupina = skupina}
