@@ -64,6 +64,8 @@ Partial Public NotInheritable Class ShellProstredie
                                                        End Function
         Try
             AppWin.Start(GetType(bMDIMain))
+            ' The end's Application.Exit leaves a quit queued that would close the next modal dialog at once.
+            Application.DoEvents()
         Finally
             DevExpress.XtraEditors.XtraMessageBox.Answer = Nothing
             sledovac.Dispose()
