@@ -93,7 +93,7 @@ Public Class GridAuditLog
         If Me.FocusedObject IsNot Nothing AndAlso Me.FocusedObject.ZmenenePolia IsNot Nothing Then
             ' Blank lines are skipped. A null ZmenenePolia or no focused entry returns an empty
             ' list, which clears the detail grid.
-            rozdelenePolia = Me.FocusedObject.ZmenenePolia.Split(New String() {Environment.NewLine}, StringSplitOptions.RemoveEmptyEntries)
+            rozdelenePolia = Me.FocusedObject.ZmenenePolia.Split(New String() {vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
 
             Dim rozdelenePoleNaPoleHodnoty As String()
 
