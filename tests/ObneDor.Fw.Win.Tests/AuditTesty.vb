@@ -76,7 +76,8 @@ Public Class AuditTesty
 
     ''' <summary>
     ''' The range form (System menu, history of record changes) refuses a start after the end; with a valid range
-    ''' the log opened for it (the criteria the menu builds) leaves out an entry older than the range.
+    ''' the log opened for it (the criteria the menu builds) shows the record's two entries of today and leaves out
+    ''' its entry older than the range.
     ''' </summary>
     <Fact>
     Public Sub RozsahAuditLogu_ObmedziZaznamy()
@@ -87,8 +88,14 @@ Public Class AuditTesty
                 Dim stary As New tAuditLog(uow) With {.Datum = Today.AddMonths(-3), .ObjektOid = oid, .Zmena = "Zmena", .Tabulka = "tMobilnaAplikacia", .ZmenenePolia = "Popis: Servis [Starý]"}
                 uow.CommitChanges()
             End Using
-            Dim odmietnute As Boolean = False
+            Dim odmietnute As Boolean = False, chyby As Integer = 0
             Dim rozsah As New FormRozsahAuditLogu(p.AppWin)
+            ' The broken rules (on both dates) are listed in a dialog; it is read and closed.
+            Dim zoznam = KedSaOtvori(Of frmDialogList)(Sub(z)
+                                                          chyby = z.PocetRiadkovCritical
+                                                          z.Close()
+                                                      End Sub)
+            Using zoznam
             Using KedSaOtvori(Of FormRozsahAuditLogu)(
                 Sub(f)
                     Prvok(Of bDateEdit)(f, "BDateEditOd").EditValue = Today.AddDays(1)
@@ -100,7 +107,9 @@ Public Class AuditTesty
                 End Sub)
                 Assert.Equal(DialogResult.OK, rozsah.ShowDialog())
             End Using
+            End Using
             Assert.True(odmietnute)
+            Assert.Equal(2, chyby)
             Assert.Equal(Today.AddDays(-7), rozsah.Datumod)
             Assert.Equal(Today, rozsah.Datumdo)
 
@@ -113,7 +122,8 @@ Public Class AuditTesty
                 Assert.Same(log, Historia())
                 Dim v = Prvok(Of uPanelGrid)(log, "UPanelGridAuditLog").GridView
                 For i = 0 To v.RowCount - 1
-                    datumy.Add(DirectCast(v.GetRow(i), tAuditLog).Datum)
+                    Dim z = DirectCast(v.GetRow(i), tAuditLog)
+                    If z.ObjektOid = oid Then datumy.Add(z.Datum)
                 Next
             Finally
                 log.Close()
