@@ -159,4 +159,43 @@ Public Class MobilneTesty
             End Try
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The app form's test buttons and the addresses' validation (handlers the form's designer does not join): with a
+    ''' LAN address that is no IP address, each test button only shows the LAN warning and opens nothing, and so does
+    ''' leaving the field.
+    ''' </summary>
+    <Fact>
+    Public Sub EditMobilnaAplikaciaN_TestyAdriesBezPlatnejLanAdresy()
+        Using p As New ShellProstredie()
+            p.PrihlasSTabulkami(TabulkyMobil)
+            Dim zar = Registruj(p)
+            Dim varovania As New List(Of String)
+            Using KedSaOtvori(Of EditMobilnaAplikaciaN)(
+                Sub(f)
+                    Dim taby = Prvok(Of bXtraTabControl)(f, "BXtraTabControl1")
+                    taby.SelectedTabPage = taby.TabPages.Cast(Of DevExpress.XtraTab.XtraTabPage)().First(Function(t) t.Name = "BXtraTabPageCesty")
+                    Application.DoEvents()
+                    Dim info = Prvok(Of bLabelControl)(f, "BLabelControl1"), lan = Prvok(Of bTextEdit)(f, "BTextEditServerLan"), web = Prvok(Of bTextEdit)(f, "BTextEditServerWeb")
+                    lan.EditValue = "server.local"
+                    For Each tlacidlo In {"BSimpleButtonTestServerLan", "BSimpleButtonTestWcfDir", "BSimpleButtonTestApkDir"}
+                        info.Text = ""
+                        Prvok(Of bSimpleButton)(f, tlacidlo).PerformClick()
+                        varovania.Add(info.Text)
+                    Next
+                    info.Text = ""
+                    lan.Focus()
+                    web.Focus()
+                    Application.DoEvents()
+                    varovania.Add(info.Text)
+                    f.SkonciBezZmien = True
+                    f.Close()
+                End Sub)
+                Dim okno As New EditMobilnaAplikaciaN(New EditDetailParametre With {.AplikaciaWin = p.AppWin, .Commit = True, .EditMod = EditMod.Oprava, .EditObject = zar.oMobilnaAplikacia})
+                okno.ShowDialog()
+            End Using
+            Assert.Equal(4, varovania.Count)
+            Assert.All(varovania, Sub(v) Assert.StartsWith("LAN", v))
+        End Using
+    End Sub
 End Class
