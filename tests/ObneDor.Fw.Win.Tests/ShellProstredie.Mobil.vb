@@ -4,6 +4,9 @@ Partial Public NotInheritable Class ShellProstredie
     ''' environment, the data initialisation run as a requested conversion (schema of the classes in the data
     ''' dictionary - the given ones are registered there first -, code lists, rights), the user's rights read.</summary>
     Public Sub PrihlasSTabulkami(ParamArray tabulky As Type())
+        ' A quit message an earlier test's program end (AplikaciaWin.Koniec: Application.Exit) left queued would end
+        ' this test's first modal dialog at once; it is taken here.
+        Application.DoEvents()
         Assert.True(AppWin.PrihlasenieUzivatela(AppWin, True))
         For Each t In tabulky
             AppData.DictionarySun.GetClassInfo(t)

@@ -9,6 +9,7 @@ Public Class VzdialenaPomocTesty
     <Fact>
     Public Sub VzdialenaPomoc_SpustiProgramZPriecinkaProgramu()
         Using p As New ShellProstredie()
+            Application.DoEvents() ' a quit message left queued by an earlier test's program end is taken
             p.AppData.Cesty.Exe = Path.Combine(p.Adresar, "ObneDor.exe")
             Dim program = Path.Combine(p.Adresar, "ObneDorTeamViewer.exe"), zaznam = Path.Combine(p.Adresar, "ObneDorTeamViewer.log")
             Dim hlasky As New List(Of String)
