@@ -198,4 +198,39 @@ Public Class MobilneTesty
             Assert.All(varovania, Sub(v) Assert.StartsWith("LAN", v))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The list's Edit button on the focused app opens the edit form the list names for its apps (EditMobilnaAplikacia;
+    ''' it goes ahead of the class's form that the program's start registers) on that app.
+    ''' </summary>
+    <Fact>
+    Public Sub GridMobilneAlikacie_OpravaOtvoriEditMobilnaAplikacia()
+        Using p As New ShellProstredie()
+            p.PrihlasSTabulkami(TabulkyMobil)
+            Dim zar = Registruj(p)
+            p.AppWin.InicializujEditForm()
+            Dim otvorena As String = Nothing
+            Using KedSaOtvori(Of GridMobilneAlikacie)(
+                Sub(f)
+                    Dim panel = Prvok(Of uPanelGrid)(f, "UPanelGridMbilneAplikacie")
+                    panel.GridView.FocusedRowHandle = 0
+                    Using KedSaOtvori(Of EditMobilnaAplikacia)(Sub(e)
+                                                                   otvorena = CType(e.EditObject, tMobilnaAplikacia).Nazov
+                                                                   e.SkonciBezZmien = True
+                                                                   e.Close()
+                                                               End Sub)
+                        panel.BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = "BarButtonItemOprava").PerformClick()
+                        Dim koniec = DateTime.Now.AddSeconds(20)
+                        While otvorena Is Nothing AndAlso DateTime.Now < koniec
+                            Application.DoEvents()
+                        End While
+                    End Using
+                    f.Close()
+                End Sub)
+                Dim okno As New GridMobilneAlikacie(p.AppWin)
+                okno.ShowDialog()
+            End Using
+            Assert.Equal("mPro", otvorena)
+        End Using
+    End Sub
 End Class
