@@ -10,15 +10,4 @@ Partial Public NotInheritable Class ShellProstredie
             uow.UpdateSchema(typy)
         End Using
     End Sub
-
-    ''' <summary>
-    ''' Fills the users' rights in the logged-in environment as the program's conversion does after it fills
-    ''' its code lists (Konverzie.PoNaplnenieDatPoPoradi), and reads the current user's rights anew.
-    ''' </summary>
-    Public Sub NaplnOpravnenia()
-        Using k As New Konverzie(AppData, EcoSpustit.LenNaplnanieOpravneni)
-            k.PoNaplnenieDatPoPoradi(True)
-        End Using
-        AppData.AktualnyUzivatel.NacitajAktualneOpravnenia()
-    End Sub
 End Class
