@@ -89,6 +89,12 @@ Public Class ChartTesty
                 Sub(f)
                     Try
                         Dim grid = Prvok(Of uPanelGrid)(f, "UPanelGridVyber")
+                        For i = 1 To 40
+                            If grid.GridView.RowCount > 0 Then Exit For
+                            Application.DoEvents()
+                            Threading.Thread.Sleep(50)
+                        Next
+                        grid.GridView.FocusedRowHandle = 0
                         Dim graf As New uPanelChart With {.Dock = DockStyle.Bottom, .Height = 200}
                         f.Controls.Add(graf)
                         graf.InitAsGridChild(grid, "OdbytPoMesiacoch", "RokMesiac", "TrzbaBezDPH", DevExpress.XtraCharts.ViewType.Bar, p.AppWin)
