@@ -37,6 +37,8 @@ Public Class PdfTesty
                                  f.Close()
                              End Using
                          End Using
+                         ' The preview's constructor shows the wait window and leaves it to the caller.
+                         Info.Cakaj(False)
                      End Sub)
         End Using
     End Sub
