@@ -179,7 +179,7 @@ Partial Public Class uPanelGrid
     ''' example, Contains(0, 0) fails because 0 &lt; 0 + 0 is false.
     ''' </summary>
     Private _loadFilterButtonRect As System.Drawing.Rectangle
-    Public RobLogikuprechadzamGrid As Boolean
+    Public RobLogikuprechadzamGrid As Boolean = True
     Private BolRefreshPodlaTimera As Boolean
     Public ZobrazovatHyperlinky As Boolean
     Private linkform As _frmEditDetail
@@ -282,8 +282,8 @@ Partial Public Class uPanelGrid
     ''' One As clause covers both names, so both fields are SuperToolTip. The next declaration works
     ''' the same way for ToolTipTitleItem.
     ''' </summary>
-    Private SuperToolTipCriteria, SuperToolTipFixCriteria As SuperToolTip
-    Private ToolTipTitleItemCriteria, ToolTipTitleItemFixCriteria As ToolTipTitleItem
+    Private SuperToolTipCriteria As New SuperToolTip, SuperToolTipFixCriteria As New SuperToolTip
+    Private ToolTipTitleItemCriteria As New ToolTipTitleItem, ToolTipTitleItemFixCriteria As New ToolTipTitleItem
 
     Private _formatMnozstva As String
     Private _formatPredajCeny As String
