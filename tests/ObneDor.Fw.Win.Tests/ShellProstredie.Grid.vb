@@ -5,6 +5,11 @@ Partial Public NotInheritable Class ShellProstredie
     ''' does -, code lists, the rights catalogue), fills every user's and group's rights as a product's
     ''' conversion does after it (PoNaplnenieDatPoPoradi) and loads them.</summary>
     Public Sub PrihlasAInicializuj()
+        ' A main window an earlier start in this test process left behind (closed, its data disposed) is no
+        ' main window of this start: forms read the user's settings through AplikaciaWin.MainForm.
+        If AplikaciaWin.MainForm IsNot Nothing AndAlso AplikaciaWin.MainForm.IsDisposed Then
+            GetType(AplikaciaWin).GetField("_MainForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Nothing)
+        End If
         Assert.True(AppWin.PrihlasenieUzivatela(AppWin, True))
         For Each t In GetType(tKraj).Assembly.GetTypes()
             If t.IsClass AndAlso Not t.IsAbstract AndAlso Not t.IsGenericTypeDefinition AndAlso GetType(DevExpress.Xpo.PersistentBase).IsAssignableFrom(t) _
