@@ -49,7 +49,6 @@ Public Class ShellInfoTesty
     <Fact>
     Public Sub ErrorForm_UkazeChybuAVarovanie()
         Using p As New ShellProstredie()
-            p.PrihlasSNastaveniamiUzivatela()
             Dim chyba As Exception
             Try
                 Throw New InvalidOperationException("skúšobná chyba")
@@ -59,22 +58,27 @@ Public Class ShellInfoTesty
             Dim popis As String = Nothing
             Dim typ As String = Nothing
             Dim zasobnik As String = Nothing
-            Using f As New ErrorForm(chyba, "Test", p.AppWin),
-                  sledovac = KedSaUkaze(Of ErrorForm)(Sub(okno)
-                                                popis = Prvok(Of Control)(okno, "BMemoPopis").Text
-                                                typ = Prvok(Of Control)(okno, "BLabelTyp").Text
-                                                zasobnik = Prvok(Of Control)(okno, "BMemoCallStack").Text
-                                                ' Errors are sent to the maker's monitor on their own (the default) a second after the form shows.
-                                                Dim koniec = Now.AddSeconds(20)
-                                                Do While Not p.Monitor.Hlasenia.Any(Function(h) h.Operacia = "ZapisChybu") AndAlso Now < koniec
-                                                    Application.DoEvents()
-                                                    Threading.Thread.Sleep(50)
-                                                Loop
-                                                Prvok(Of Button)(okno, "BSimpleButtonOK").PerformClick()
-                                            End Sub)
-                f.ShowDialog()
-                Assert.Equal("Chyba", f.Text)
-            End Using
+            Dim nadpis As String = Nothing
+            p.Spusti(Sub(hlavne)
+                         p.DoplnTabulkuNastaveni()
+                         Using f As New ErrorForm(chyba, "Test", p.AppWin),
+                               sledovac = KedSaUkaze(Of ErrorForm)(Sub(okno)
+                                                                       popis = Prvok(Of Control)(okno, "BMemoPopis").Text
+                                                                       typ = Prvok(Of Control)(okno, "BLabelTyp").Text
+                                                                       zasobnik = Prvok(Of Control)(okno, "BMemoCallStack").Text
+                                                                       ' Errors are sent to the maker's monitor on their own (the default) a second after the form shows.
+                                                                       Dim koniec = Now.AddSeconds(20)
+                                                                       Do While Not p.Monitor.Hlasenia.Any(Function(h) h.Operacia = "ZapisChybu") AndAlso Now < koniec
+                                                                           Application.DoEvents()
+                                                                           Threading.Thread.Sleep(50)
+                                                                       Loop
+                                                                       Prvok(Of Button)(okno, "BSimpleButtonOK").PerformClick()
+                                                                   End Sub)
+                             f.ShowDialog()
+                             nadpis = f.Text
+                         End Using
+                     End Sub)
+            Assert.Equal("Chyba", nadpis)
             Assert.Equal("skúšobná chyba" & vbCrLf & "Test", popis)
             Assert.Equal(GetType(InvalidOperationException).ToString(), typ)
             Assert.Contains("ErrorForm_UkazeChybuAVarovanie", zasobnik)

@@ -45,4 +45,49 @@ Public Class ShellMdiMenuTesty
             DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(povodny)
         End Try
     End Sub
+
+    ''' <summary>Okná: the System bar's windows list names the windows open in the main window and choosing one activates it.</summary>
+    <Fact>
+    Public Sub Okna_ZoznamOtvorenychOkienAktivujeZvolene()
+        Using p As New ShellProstredie()
+            Dim texty As New List(Of String)
+            Dim aktivne As Form = Nothing
+            Dim prve As Form = Nothing
+            p.Spusti(Sub(okno)
+                         Dim okna = {"Zámky", "Prehľad"}.Select(Function(t) New bXtraForm(p.AppWin) With {.Text = t, .MdiParent = okno}).ToList()
+                         okna.ForEach(Sub(f) f.Show())
+                         prve = okna(0)
+                         okna(1).Activate()
+                         Dim polozka = ZobrazenePolozky(okno).OfType(Of ToolStripDropDownItem)().First(Function(t) t.Tag Is okno.BarSYSTEMOkna)
+                         polozka.ShowDropDown()
+                         texty.AddRange(polozka.DropDownItems.Cast(Of ToolStripItem)().Select(Function(t) t.Text))
+                         polozka.DropDownItems(0).PerformClick()
+                         polozka.HideDropDown()
+                         aktivne = okno.ActiveMdiChild
+                         okna.ForEach(Sub(f) f.Close())
+                     End Sub)
+            Assert.Equal("1 Zámky|2 Prehľad", String.Join("|", texty))
+            Assert.Same(prve, aktivne)
+        End Using
+    End Sub
+
+    ''' <summary>The menu and bar items a form shows (its tool strips and their drop-downs).</summary>
+    Private Shared Function ZobrazenePolozky(c As Control) As IEnumerable(Of ToolStripItem)
+        Dim polozky As New List(Of ToolStripItem)
+        Dim pridaj As Action(Of ToolStripItemCollection) = Nothing
+        pridaj = Sub(kolekcia)
+                     For Each t As ToolStripItem In kolekcia
+                         polozky.Add(t)
+                         If TypeOf t Is ToolStripDropDownItem Then pridaj(DirectCast(t, ToolStripDropDownItem).DropDownItems)
+                     Next
+                 End Sub
+        For Each pas In VsetkyPrvky(c).OfType(Of ToolStrip)()
+            pridaj(pas.Items)
+        Next
+        Return polozky
+    End Function
+
+    Private Shared Function VsetkyPrvky(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(VsetkyPrvky(x)))
+    End Function
 End Class

@@ -1,6 +1,11 @@
 ''' <summary>Log in and change password (issue 4, item 2), through SpravaDatovehoProstredia and its login dialog.</summary>
 Public Class ShellPrihlasenieTesty
 
+    ''' <summary>The password checks run as in a release build: the program's start sets developer mode (which lets any password in) from the build, and a test before may have left it on.</summary>
+    Public Sub New()
+        Systemove.VyvojarskyMod = False
+    End Sub
+
     ''' <summary>The login dialog refuses a wrong password with a message, then logs the user in with the right one.</summary>
     <Fact>
     Public Sub PrihlasovaciDialog_ZleHesloOdmietne_SpravnePrihlasi()

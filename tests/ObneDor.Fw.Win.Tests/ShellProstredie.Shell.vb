@@ -7,6 +7,11 @@ Partial Public NotInheritable Class ShellProstredie
     ''' </summary>
     Public Sub PrihlasSNastaveniamiUzivatela()
         Assert.True(AppWin.PrihlasenieUzivatela(AppWin, True))
+        DoplnTabulkuNastaveni()
+    End Sub
+
+    ''' <summary>The user's settings table brought into the logged-in environment's schema, as the start's data conversion does.</summary>
+    Public Sub DoplnTabulkuNastaveni()
         ' As ResetDatalayer does when the data need a conversion: a layer that may create missing tables.
         AppData.NastavDefaultDataLayerSun(AppData.SpolocneAppData.ConnectStringSun, DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)
         Using uow As New UnitOfWorkSun(AppData)

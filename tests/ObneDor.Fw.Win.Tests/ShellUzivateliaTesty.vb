@@ -1,6 +1,11 @@
 ''' <summary>Users, stand-ins and locks (issue 4, item 2), on a logged-in SQLite environment.</summary>
 Public Class ShellUzivateliaTesty
 
+    ''' <summary>The password checks run as in a release build: the program's start sets developer mode (which lets any password in) from the build, and a test before may have left it on.</summary>
+    Public Sub New()
+        Systemove.VyvojarskyMod = False
+    End Sub
+
     ''' <summary>A user with a stand-in (Zastupovanie) logs in with the stand-in's password, and the login is marked as substitution.</summary>
     <Fact>
     Public Sub Zastupovanie_HesloZastupujucehoPrihlasiAkoZastupovanie()
