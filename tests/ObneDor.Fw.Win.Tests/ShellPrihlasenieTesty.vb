@@ -38,38 +38,38 @@ Public Class ShellPrihlasenieTesty
     <Fact>
     Public Sub ZmenaHesla_LenPriZhode_PotomPlatiNoveHeslo()
         Using p As New ShellProstredie()
-            p.PrihlasSNastaveniamiUzivatela()
-            Dim uzivatel As tUzivatel = p.AppData.AktualnyUzivatel
-            Dim vystrahy As New List(Of String)
-            DevExpress.XtraEditors.XtraMessageBox.Answer = Function(text, caption, buttons)
-                                                               vystrahy.Add(text)
-                                                               Return DialogResult.OK
-                                                           End Function
             Dim vysledok As DialogResult
-            Try
-                Using f As New frmZmenaHesla(p.AppWin) With {.VybranyUzivatel = uzivatel}
-                    Using KedSaUkaze(Of frmZmenaHesla)(
-                        Sub(okno)
-                            Prvok(Of Control)(okno, "BTextEditNoveHeslo").Text = "tajne1"
-                            Prvok(Of Control)(okno, "BTextEditOpakovaneHeslo").Text = "tajne2"
-                            Prvok(Of Button)(okno, "BSimpleButtonOK").PerformClick()
-                            Prvok(Of Control)(okno, "BTextEditOpakovaneHeslo").Text = "tajne1"
-                            Prvok(Of Button)(okno, "BSimpleButtonOK").PerformClick()
-                        End Sub)
-                        vysledok = f.ShowDialog()
-                    End Using
-                    Assert.Equal(DialogResult.OK, vysledok)
-                    uzivatel.Heslo = Prvok(Of Control)(f, "BTextEditNoveHeslo").Text
-                End Using
-            Finally
-                DevExpress.XtraEditors.XtraMessageBox.Answer = Nothing
-            End Try
-            uzivatel.Save()
-            uzivatel.Session.CommitTransaction()
-            Assert.Single(vystrahy)
-            Dim sprava As New SpravaDatovehoProstredia(p.AppWin)
-            Assert.False(sprava.ZistiCiJeHesloOK(False, "tajne2", uzivatel))
-            Assert.True(sprava.ZistiCiJeHesloOK(False, "tajne1", uzivatel))
+            Dim vystrahy As Integer
+            Dim zleHeslo, noveHeslo As Boolean
+            p.Spusti(Sub(hlavne)
+                         p.DoplnTabulkuNastaveni()
+                         Dim uzivatel As tUzivatel = p.AppData.AktualnyUzivatel
+                         Dim predtym = p.Hlasky.Count
+                         Using f As New frmZmenaHesla(p.AppWin) With {.VybranyUzivatel = uzivatel}
+                             Using KedSaUkaze(Of frmZmenaHesla)(
+                                 Sub(okno)
+                                     Prvok(Of Control)(okno, "BTextEditNoveHeslo").Text = "tajne1"
+                                     Prvok(Of Control)(okno, "BTextEditOpakovaneHeslo").Text = "tajne2"
+                                     Prvok(Of Button)(okno, "BSimpleButtonOK").PerformClick()
+                                     Prvok(Of Control)(okno, "BTextEditOpakovaneHeslo").Text = "tajne1"
+                                     Prvok(Of Button)(okno, "BSimpleButtonOK").PerformClick()
+                                 End Sub)
+                                 vysledok = f.ShowDialog()
+                             End Using
+                             vystrahy = p.Hlasky.Count - predtym
+                             If vysledok <> DialogResult.OK Then Return
+                             uzivatel.Heslo = Prvok(Of Control)(f, "BTextEditNoveHeslo").Text
+                         End Using
+                         uzivatel.Save()
+                         uzivatel.Session.CommitTransaction()
+                         Dim sprava As New SpravaDatovehoProstredia(p.AppWin)
+                         zleHeslo = sprava.ZistiCiJeHesloOK(False, "tajne2", uzivatel)
+                         noveHeslo = sprava.ZistiCiJeHesloOK(False, "tajne1", uzivatel)
+                     End Sub)
+            Assert.Equal(DialogResult.OK, vysledok)
+            Assert.Equal(1, vystrahy)
+            Assert.False(zleHeslo)
+            Assert.True(noveHeslo)
         End Using
     End Sub
 End Class

@@ -44,6 +44,9 @@ Public Module ShellDialogyShell
     ''' may already run.
     ''' </summary>
     Public Function KedSaUkaze(Of T As Form)(odpoved As Action(Of T)) As Timer
+        ' An earlier test's Koniec (Application.Exit) may leave its quit message in the thread's queue
+        ' (the program ends after it); a modal dialog shown next would end on it at once. Taken here.
+        Application.DoEvents()
         Dim sledovac As New Timer With {.Interval = 150}
         Dim hotovo As Boolean = False
         Dim videny As Form = Nothing
