@@ -38,4 +38,39 @@ Public Class ShellProstrediaTesty
             Assert.Equal("Druhe", sprava.Vybrany.Nazov)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The list's Nový opens EditDatoveProstredieN for a new SQLite environment; saved, it is in the list of
+    ''' environments. Its Oprava opens the same form on the focused environment and a changed name is kept.
+    ''' </summary>
+    <Fact(Skip:="Open: as ZoznamProstredi_VybraneProstredieSaVrati - the list's grid panel stops with nobody logged in before its Nový/Oprava can be pressed")>
+    Public Sub ZoznamProstredi_NoveAOpraveneProstredie()
+        Using p As New ShellProstredie()
+            Dim sprava As New SpravaDatovehoProstredia(p.AppWin)
+            Assert.True(sprava.AutoStart(True, "", "", False))
+            Dim tlacidlo = Function(f As Form, meno As String) Prvok(Of uPanelGridDatoveProstredia)(f, "UPanelGridDatoveProstredia1").BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = meno)
+            For Each krok In {"BarButtonItemNovy", "BarButtonItemOprava"}
+                Dim nazov = If(krok = "BarButtonItemNovy", "Nove", "Premenovane")
+                Using editor = KedSaUkaze(Of EditDatoveProstredieN)(Sub(e)
+                                                                 Prvok(Of Control)(e, "BTextNazov").Text = nazov
+                                                                 Prvok(Of Control)(e, "BTextDatabaseName").Text = Path.Combine(p.Adresar, "nove.db")
+                                                                 e.AcceptButton.PerformClick()
+                                                             End Sub),
+                      zoznam = KedSaUkaze(Of GridDatoveProstrediaN)(Sub(f)
+                                                                        Dim view = Prvok(Of uPanelGridDatoveProstredia)(f, "UPanelGridDatoveProstredia1").GridView
+                                                                        For i = 0 To view.RowCount - 1
+                                                                            If DirectCast(view.GetRow(i), tDatoveProstredie).Nazov = "Nove" Then view.FocusedRowHandle = i
+                                                                        Next
+                                                                        tlacidlo(f, krok).PerformClick()
+                                                                        f.Close()
+                                                                    End Sub)
+                    sprava.SpravujDatoveProstredia(sprava.PrihlaseneDatoveProstredie.DatoveProstredie)
+                End Using
+            Next
+            sprava.UowDP.DropIdentityMap()
+            Dim prostredia = New XPCollectionSun(sprava.UowDP, GetType(tDatoveProstredie)).Cast(Of tDatoveProstredie)().Select(Function(d) d.Nazov).ToList()
+            Assert.Contains("Premenovane", prostredia)
+            Assert.Equal(2, prostredia.Count)
+        End Using
+    End Sub
 End Class
