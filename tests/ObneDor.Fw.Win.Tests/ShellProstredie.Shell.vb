@@ -7,6 +7,11 @@ Partial Public NotInheritable Class ShellProstredie
     ''' </summary>
     Public Sub PrihlasSNastaveniamiUzivatela()
         Assert.True(AppWin.PrihlasenieUzivatela(AppWin, True))
+        DoplnTabulkuNastaveni()
+    End Sub
+
+    ''' <summary>The user's settings table brought into the logged-in environment's schema, as the start's data conversion does.</summary>
+    Public Sub DoplnTabulkuNastaveni()
         ' As ResetDatalayer does when the data need a conversion: a layer that may create missing tables.
         AppData.NastavDefaultDataLayerSun(AppData.SpolocneAppData.ConnectStringSun, DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)
         Using uow As New UnitOfWorkSun(AppData)
@@ -39,6 +44,9 @@ Public Module ShellDialogyShell
     ''' may already run.
     ''' </summary>
     Public Function KedSaUkaze(Of T As Form)(odpoved As Action(Of T)) As Timer
+        ' An earlier test's Koniec (Application.Exit) may leave its quit message in the thread's queue
+        ' (the program ends after it); a modal dialog shown next would end on it at once. Taken here.
+        Application.DoEvents()
         Dim sledovac As New Timer With {.Interval = 150}
         Dim hotovo As Boolean = False
         Dim videny As Form = Nothing
