@@ -599,7 +599,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool EditingValueModified => editingValue != null;
         public XtraEditors.BaseEdit ActiveEditor => null;
         public bool IsEditing => false;
-        public virtual void RefreshRow(int rowHandle) { GridControl?.Dgv.InvalidateRow(rowHandle >= 0 && rowHandle < (GridControl?.Dgv.RowCount ?? 0) ? rowHandle : 0); }
+        public virtual void RefreshRow(int rowHandle) { var d = GridControl?.Dgv; if (d != null && d.RowCount > 0) d.InvalidateRow(rowHandle >= 0 && rowHandle < d.RowCount ? rowHandle : 0); }
         public void RefreshRowCell(int rowHandle, GridColumn column) => RefreshRow(rowHandle);
         public void RefreshEditor(bool updateEditorValue) { }
         // focus
