@@ -289,4 +289,31 @@ Public Class UzivateliaOpravneniaTesty
             End Using
         End Using
     End Sub
+
+    ''' <summary>
+    ''' In Users, a right given to the user himself in his rights panel (the cell edited) is stored at once and wins
+    ''' over his group's refusal; his other rights still follow the group.
+    ''' </summary>
+    <Fact>
+    Public Sub OpravneniePouzivatela_VlastnePravoPrebijeSkupinu()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno)
+                         p.NaplnOpravnenia()
+                         p.VytvorSkupinuSPouzivatelom("Obchod", "Jana")
+                         p.RegistrujSystemoveOkna()
+                         Try
+                             Dim grid = p.OtvorZMenu(Of GridUzivatel)(okno, "BarSYSTEMSystemUzivatelia")
+                             p.ZamerajRiadok(Prvok(Of uPanelGridUzivatel)(grid, "uPanelGridUzivatelia"), Function(r) CType(r, tUzivatel).LoginMeno = "Jana")
+                             Dim prava = Prvok(Of UpanelGridOpravnenia)(grid, "UPanelGridOpravnenia")
+                             Assert.Equal("Jana", CType(prava.ParentObject, tUzivatel).LoginMeno)
+                             p.ZamerajRiadok(prava, Function(r) CType(r, tOpravnenie).Typ.Id = "Zalohovanie")
+                             prava.GridView.SetRowCellValue(prava.GridView.FocusedRowHandle, "Pristup", ePristup.Povolené)
+                         Finally
+                             p.OdregistrujSystemoveOkna()
+                         End Try
+                     End Sub)
+            Assert.Equal(ePristup.Povolené, p.PristupPouzivatela("Jana", "Zalohovanie"))
+            Assert.Equal(ePristup.Zakázané, p.PristupPouzivatela("Jana", "ExportDoExcelu"))
+        End Using
+    End Sub
 End Class
