@@ -316,4 +316,42 @@ Public Class UzivateliaOpravneniaTesty
             Assert.Equal(ePristup.Zakázané, p.PristupPouzivatela("Jana", "ExportDoExcelu"))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' An agenda a product registers gets a right per group; in Groups the group's agenda right changed through
+    ''' EditZmenaOpravneniaAgenda is what its user reads for the agenda.
+    ''' </summary>
+    <Fact>
+    Public Sub ZmenaOpravneniaAgendySkupiny_PlatiPreJejPouzivatela()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno)
+                         p.NaplnOpravnenia()
+                         Using uow As New UnitOfWorkSun(p.AppData)
+                             Opravnenie.VytvorOpravneniaAgenda(uow, eAplikaciaTyp.Data, "Zákazky", "Zakazky")
+                             uow.CommitChanges()
+                         End Using
+                         p.VytvorSkupinuSPouzivatelom("Obchod", "Jana")
+                         p.RegistrujSystemoveOkna()
+                         Try
+                             Dim grid = p.OtvorZMenu(Of GridUzivatelSkupina)(okno, "BarSYSTEMSystemSkupiny")
+                             ' The agenda rights' tab is chosen, then the group.
+                             Prvok(Of DevExpress.XtraLayout.LayoutControl)(grid, "BLayoutControl1").Root.AllItems().OfType(Of DevExpress.XtraLayout.TabbedGroup)().First(Function(t) t.Name = "TabbedControlGroup1").SelectedTabPageIndex = 1
+                             p.ZamerajRiadok(Prvok(Of uPanelGridUzivatel)(grid, "uPanelGridUzivatelSkupina"), Function(r) CType(r, tUzivatelSkupina).LoginMeno = "Obchod")
+                             Dim agendy = Prvok(Of UpanelGridOpravneniaAgenda)(grid, "UpanelGridOpravneniaAgendaSkupina")
+                             p.ZamerajRiadok(agendy, Function(r) CType(r, tOpravnenieAgenda).Typ.Id = "Zakazky")
+                             p.ObsluzFormu(Of EditZmenaOpravneniaAgenda)(Sub() p.TlacidloPanela(agendy, "BarButtonItemZmenaOpravneniAgendy").PerformClick(),
+                                                                         Sub(f)
+                                                                             Prvok(Of DevExpress.XtraEditors.BaseEdit)(f, "BImageComboBoxEditCitanie").EditValue = eOpravnenieAgendaUzivatel.Vlastné
+                                                                             Prvok(Of Button)(f, "BSimpleButtonZmenitOpravnenia").PerformClick()
+                                                                         End Sub)
+                         Finally
+                             p.OdregistrujSystemoveOkna()
+                         End Try
+                     End Sub)
+            Using uow As New UnitOfWorkSun(p.AppData)
+                Dim jana = uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", "Jana"))
+                Assert.Equal(eOpravnenieAgendaUzivatel.Vlastné, jana.PristupAgendyCZV("Zakazky", eOpravnenieAgendaCo.Čítanie, True))
+            End Using
+        End Using
+    End Sub
 End Class
