@@ -65,6 +65,9 @@ End Class
 Partial Public NotInheritable Class ShellProstredie
     ''' <summary>Opens a System menu window the way the program does (its bar item) and returns its form once shown.</summary>
     Public Function OtvorZMenu(Of T As Form)(okno As bMDIMain, polozka As String) As T
+        ' A wait window an earlier start in this process left behind was closed with its application: a new one is made.
+        Dim cakaj = GetType(Info).GetField("_OknoCakaj", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        If TryCast(cakaj.GetValue(Nothing), Form)?.IsDisposed Then cakaj.SetValue(Nothing, Nothing)
         PolozkaSystemu(okno, polozka).PerformClick()
         Dim f = OtvoreneOkno(Of T)(okno)
         Assert.NotNull(f)
