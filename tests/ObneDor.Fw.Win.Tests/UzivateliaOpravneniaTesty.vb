@@ -289,4 +289,69 @@ Public Class UzivateliaOpravneniaTesty
             End Using
         End Using
     End Sub
+
+    ''' <summary>
+    ''' In Users, a right given to the user himself in his rights panel (the cell edited) is stored at once and wins
+    ''' over his group's refusal; his other rights still follow the group.
+    ''' </summary>
+    <Fact>
+    Public Sub OpravneniePouzivatela_VlastnePravoPrebijeSkupinu()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno)
+                         p.NaplnOpravnenia()
+                         p.VytvorSkupinuSPouzivatelom("Obchod", "Jana")
+                         p.RegistrujSystemoveOkna()
+                         Try
+                             Dim grid = p.OtvorZMenu(Of GridUzivatel)(okno, "BarSYSTEMSystemUzivatelia")
+                             p.ZamerajRiadok(Prvok(Of uPanelGridUzivatel)(grid, "uPanelGridUzivatelia"), Function(r) CType(r, tUzivatel).LoginMeno = "Jana")
+                             Dim prava = Prvok(Of UpanelGridOpravnenia)(grid, "UPanelGridOpravnenia")
+                             Assert.Equal("Jana", CType(prava.ParentObject, tUzivatel).LoginMeno)
+                             p.ZamerajRiadok(prava, Function(r) CType(r, tOpravnenie).Typ.Id = "Zalohovanie")
+                             prava.GridView.SetRowCellValue(prava.GridView.FocusedRowHandle, "Pristup", ePristup.Povolené)
+                         Finally
+                             p.OdregistrujSystemoveOkna()
+                         End Try
+                     End Sub)
+            Assert.Equal(ePristup.Povolené, p.PristupPouzivatela("Jana", "Zalohovanie"))
+            Assert.Equal(ePristup.Zakázané, p.PristupPouzivatela("Jana", "ExportDoExcelu"))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' An agenda a product registers gets a right per group; in Groups the group's agenda right changed through
+    ''' EditZmenaOpravneniaAgenda is what its user reads for the agenda.
+    ''' </summary>
+    <Fact>
+    Public Sub ZmenaOpravneniaAgendySkupiny_PlatiPreJejPouzivatela()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno)
+                         p.NaplnOpravnenia()
+                         Using uow As New UnitOfWorkSun(p.AppData)
+                             Opravnenie.VytvorOpravneniaAgenda(uow, eAplikaciaTyp.Data, "Zákazky", "Zakazky")
+                             uow.CommitChanges()
+                         End Using
+                         p.VytvorSkupinuSPouzivatelom("Obchod", "Jana")
+                         p.RegistrujSystemoveOkna()
+                         Try
+                             Dim grid = p.OtvorZMenu(Of GridUzivatelSkupina)(okno, "BarSYSTEMSystemSkupiny")
+                             ' The agenda rights' tab is chosen, then the group.
+                             Prvok(Of DevExpress.XtraLayout.LayoutControl)(grid, "BLayoutControl1").Root.AllItems().OfType(Of DevExpress.XtraLayout.TabbedGroup)().First(Function(t) t.Name = "TabbedControlGroup1").SelectedTabPageIndex = 1
+                             p.ZamerajRiadok(Prvok(Of uPanelGridUzivatel)(grid, "uPanelGridUzivatelSkupina"), Function(r) CType(r, tUzivatelSkupina).LoginMeno = "Obchod")
+                             Dim agendy = Prvok(Of UpanelGridOpravneniaAgenda)(grid, "UpanelGridOpravneniaAgendaSkupina")
+                             p.ZamerajRiadok(agendy, Function(r) CType(r, tOpravnenieAgenda).Typ.Id = "Zakazky")
+                             p.ObsluzFormu(Of EditZmenaOpravneniaAgenda)(Sub() p.TlacidloPanela(agendy, "BarButtonItemZmenaOpravneniAgendy").PerformClick(),
+                                                                         Sub(f)
+                                                                             Prvok(Of DevExpress.XtraEditors.BaseEdit)(f, "BImageComboBoxEditCitanie").EditValue = eOpravnenieAgendaUzivatel.Vlastné
+                                                                             Prvok(Of Button)(f, "BSimpleButtonZmenitOpravnenia").PerformClick()
+                                                                         End Sub)
+                         Finally
+                             p.OdregistrujSystemoveOkna()
+                         End Try
+                     End Sub)
+            Using uow As New UnitOfWorkSun(p.AppData)
+                Dim jana = uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", "Jana"))
+                Assert.Equal(eOpravnenieAgendaUzivatel.Vlastné, jana.PristupAgendyCZV("Zakazky", eOpravnenieAgendaCo.Čítanie, True))
+            End Using
+        End Using
+    End Sub
 End Class
