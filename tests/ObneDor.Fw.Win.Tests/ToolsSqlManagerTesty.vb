@@ -282,7 +282,7 @@ Public Class ToolsSqlManagerTesty
     ''' On a MariaDB environment the backup is the SQL dump: the dialog lists the database's objects and the
     ''' script written creates the tables and inserts their rows.
     ''' </summary>
-    <Fact(Skip:="Open: on a MariaDB environment tUzivatelBase gets no column for tUzivatel's members (ParentTable inheritance; no Skupina column), so the user's group is Nothing and closing the dump dialog stops in LayFormulara.JeMozneUkladatRozlozenie")>
+    <Fact>
     Public Sub SqlManager_MariaDb_DumpZapiseTabulky()
         Using server = ServerDatabazy.MariaDb(), p As New ShellProstredie()
             ' The environment record names the server, as the user enters it; the application opens it and logs in.
@@ -296,6 +296,10 @@ Public Class ToolsSqlManagerTesty
             p.AppData.AktualneDatoveProstredie = zaznam
             p.AppData.AktualneSDatoveProstredie.ConnectionStringPreDatoveProstredie = dp
             p.AppData.SpolocneAppData.ConnectStringSun = ConnectionSun.DajConnectionString(zaznam)
+            ' The framework's persistent classes are in the data dictionary before the schema is made (as a product's dictionary has them).
+            For Each t In GetType(tKraj).Assembly.GetTypes()
+                If t.IsClass AndAlso Not t.IsAbstract AndAlso Not t.IsGenericTypeDefinition AndAlso GetType(DevExpress.Xpo.PersistentBase).IsAssignableFrom(t) AndAlso Not t.IsDefined(GetType(NonPersistentAttribute), False) Then p.AppData.DictionarySun.GetClassInfo(t)
+            Next
             p.AppData.NastavDefaultDataLayerSun(p.AppData.SpolocneAppData.ConnectStringSun, DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)
             ' A new environment's first data (the administrators' group and users), as the environments' manager makes it.
             Inicializacia.DataVytvor(p.AppData)
@@ -322,7 +326,9 @@ Public Class ToolsSqlManagerTesty
             Assert.Contains("tUzivatelBase", objekty)
             Dim dump = File.ReadAllText(subor)
             Assert.Contains("CREATE TABLE `osoba`", dump)
-            Assert.Contains("INSERT INTO `osoba` (`id`,`meno`) VALUES (1,'Jano')," & vbCrLf & "(2,'Fero');", dump)
+            ' Texts are written as their UTF-8 bytes.
+            Dim hex = Function(t As String) "CONVERT(X'" & BitConverter.ToString(System.Text.Encoding.UTF8.GetBytes(t)).Replace("-", "") & "' USING utf8mb4)"
+            Assert.Contains("INSERT INTO `osoba` (`id`,`meno`) VALUES (1," & hex("Jano") & ")," & vbCrLf & "(2," & hex("Fero") & ");", dump)
         End Using
     End Sub
 
