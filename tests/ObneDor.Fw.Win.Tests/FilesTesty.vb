@@ -103,4 +103,97 @@ Public Class FilesTesty
             Assert.Contains("FTP prenos bol úspešný.", p.Hlasky)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The attachments of a record as the grid opens them (its Príloha cell: GridListDokument over the record's
+    ''' Prilohy, file panel uPanelGridFile): a file dropped on the panel becomes an attachment holding the file's
+    ''' bytes, name and size, saved with the record when the window closes.
+    ''' </summary>
+    <Fact>
+    Public Sub PrilohyZaznamu_PretiahnutySuborSaUlozi()
+        Using p As New ShellProstredie()
+            Dim subor = Path.Combine(p.Adresar, "zmluva.txt")
+            File.WriteAllText(subor, "Zmluva o dielo č. 7")
+            Dim oid As Guid
+            ' Logged in and initialised as the start does (rights of the user included).
+            p.PrihlasAInicializuj()
+            ' The tables of the test's module classes (the conversion leaves out classes of Fw.Win assemblies).
+            Using tvorba As New UnitOfWork(XpoDefault.GetDataLayer(p.AppData.SpolocneAppData.ConnectStringSun, DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema))
+                tvorba.UpdateSchema(GetType(tTestSpis), GetType(tTestPriloha))
+            End Using
+            Dim zdroj As New UnitOfWorkSun(p.AppData)
+            Dim spis As New tTestSpis(zdroj) With {.Nazov = "Zmluva"}
+            zdroj.CommitChanges()
+            oid = spis.Oid
+            Using f As New GridListDokument(p.AppWin, Point.Empty) With {.AktualnyRiadok = spis, .MozemComitovat = True}
+                Using KedSaOtvori(Of GridListDokument)(
+                    Sub(o)
+                        Try
+                            Dim panel = Prvok(Of uPanelGridFile)(o, "PanelGridPrilohy")
+                            panel.pp.DragDropPriloha(Nothing, {subor})
+                            Assert.Equal(1, panel.GridView.RowCount)
+                        Finally
+                            o.Close()
+                        End Try
+                    End Sub)
+                    f.ShowDialog()
+                End Using
+            End Using
+            Using uow As New UnitOfWorkSun(p.AppData)
+                Dim priloha = uow.GetObjectByKey(Of tTestSpis)(oid).Prilohy.Cast(Of tTestPriloha)().Single()
+                Assert.Equal("zmluva.txt", priloha.NazovSuboru)
+                Assert.Equal("txt", priloha.Pripona)
+                Assert.Equal("Zmluva o dielo č. 7", Text.Encoding.UTF8.GetString(priloha.Data))
+                Assert.Equal(New FileInfo(subor).Length, priloha.Velkost)
+            End Using
+        End Using
+    End Sub
+End Class
+
+''' <summary>A record with attachments, as a module's documents have them (test data class).</summary>
+<Persistent("tTestSpis")>
+Public Class tTestSpis
+    Inherits XPObjectObneDor
+    Public Sub New(session As Session)
+        MyBase.New(session)
+    End Sub
+    Public Overrides ReadOnly Property LogString As String
+        Get
+            Return Nazov
+        End Get
+    End Property
+    Private _nazov As String
+    Public Property Nazov As String
+        Get
+            Return _nazov
+        End Get
+        Set(value As String)
+            SetPropertyValue("Nazov", _nazov, value)
+        End Set
+    End Property
+    <Association("TestSpis-Prilohy", GetType(tTestPriloha))>
+    Public ReadOnly Property Prilohy As XPCollectionSun
+        Get
+            Return CType(GetCollection("Prilohy"), XPCollectionSun)
+        End Get
+    End Property
+End Class
+
+''' <summary>An attachment of tTestSpis (test data class).</summary>
+<Persistent("tTestPriloha")>
+Public Class tTestPriloha
+    Inherits tPrilohaNpBase
+    Public Sub New(session As Session)
+        MyBase.New(session)
+    End Sub
+    Private _spis As tTestSpis
+    <Association("TestSpis-Prilohy")>
+    Public Property Spis As tTestSpis
+        Get
+            Return _spis
+        End Get
+        Set(value As tTestSpis)
+            SetPropertyValue("Spis", _spis, value)
+        End Set
+    End Property
 End Class

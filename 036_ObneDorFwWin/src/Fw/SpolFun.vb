@@ -550,12 +550,27 @@ Public Module SpolFun
         Return je
     End Function
 
-    <DllImport("kernel32.dll")>
-    Public Function GetConsoleWindow() As IntPtr
+    <DllImport("kernel32.dll", EntryPoint:="GetConsoleWindow")>
+    Private Function GetConsoleWindowWin() As IntPtr
     End Function
 
-    <DllImport("user32.dll")>
+    <DllImport("user32.dll", EntryPoint:="ShowWindow")>
+    Private Function ShowWindowWin(ByVal hWnd As IntPtr, ByVal nCmdShow As Integer) As Boolean
+    End Function
+
+    ''' <summary>The process's console window; none (Zero) where the system lacks the call (no kernel32 under Mono on Linux).</summary>
+    Public Function GetConsoleWindow() As IntPtr
+        Try
+            Return GetConsoleWindowWin()
+        Catch ex As Exception When TypeOf ex Is EntryPointNotFoundException OrElse TypeOf ex Is DllNotFoundException
+            Return IntPtr.Zero
+        End Try
+    End Function
+
+    ''' <summary>Shows the window (nCmdShow as the Windows call); no window (Zero) is nothing to show.</summary>
     Public Function ShowWindow(ByVal hWnd As IntPtr, ByVal nCmdShow As Integer) As Boolean
+        If hWnd = IntPtr.Zero Then Return False
+        Return ShowWindowWin(hWnd, nCmdShow)
     End Function
 #End Region
 
