@@ -148,6 +148,61 @@ Public Class FilesTesty
             End Using
         End Using
     End Sub
+    ''' <summary>
+    ''' The pictures window of a record as a module opens it (EditObrazky with the module's picture helper, shown
+    ''' as a dialog, its panel given the folder by InitAsPanelObrazkov): the viewer lists the record's pictures from
+    ''' the pictures folder (files "PREFIX_*", "_" of the record's name standing as "-"), not those of other records;
+    ''' closing the window lets the panel go.
+    ''' </summary>
+    <Fact>
+    Public Sub ObrazkyZaznamu_OknoUkazeObrazkyZaznamu()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            Dim obrazky = Path.Combine(p.Adresar, "obrazky")
+            Dim adresar = Path.Combine(obrazky, "Karty")
+            Directory.CreateDirectory(adresar)
+            Using b As New Bitmap(8, 8)
+                b.Save(Path.Combine(adresar, "K-1_predok.png"), Imaging.ImageFormat.Png)
+                b.Save(Path.Combine(adresar, "K-1_zadok.png"), Imaging.ImageFormat.Png)
+                b.Save(Path.Combine(adresar, "K-2_predok.png"), Imaging.ImageFormat.Png)
+            End Using
+            Dim zaznam As New tTestSpis(New UnitOfWorkSun(p.AppData)) With {.Nazov = "K_1"}
+            Dim pomocnik As New TestObrazkovyHelper(p.AppWin, zaznam)
+            Dim nazvy As String() = Nothing
+            Using f As New EditObrazky(p.AppWin, pomocnik)
+                pomocnik.InitAsPanelObrazkov("Karty", "Karta", True, obrazky, "", -1)
+                Using KedSaOtvori(Of EditObrazky)(
+                    Sub(o)
+                        Try
+                            Dim prehliadac = VsetkyPrvky(o).OfType(Of UpanelObrazky)().First()
+                            nazvy = prehliadac.FileListN.Cast(Of ExplorerFile)().Select(Function(x) x.Text).ToArray()
+                        Finally
+                            o.Close()
+                        End Try
+                    End Sub)
+                    f.ShowDialog()
+                End Using
+            End Using
+            Assert.Equal({"K-1_predok.png", "K-1_zadok.png"}, nazvy)
+            Assert.Null(pomocnik.PanelObrazkov)
+        End Using
+    End Sub
+
+    Private Shared Function VsetkyPrvky(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(d) {d}.Concat(VsetkyPrvky(d)))
+    End Function
+End Class
+
+''' <summary>A module's picture helper (as ObrazkovyHelperKarty): the pictures of the edited record, by its name.</summary>
+Public Class TestObrazkovyHelper
+    Inherits FwObrazkovyHelper
+    Public Sub New(aplikaciaWin As AplikaciaWin, zaznam As tTestSpis)
+        MyBase.New(aplikaciaWin, Nothing, zaznam, True, GetType(tTestSpis))
+    End Sub
+    Public Overrides Sub ZobrazObrazkyVOkne()
+        MyBase.ZobrazObrazkyVOkne()
+        If PanelObrazkov IsNot Nothing Then PanelObrazkov.ZobrazObrazkyVOkne(DirectCast(XpObjectEdit, tTestSpis).Nazov, "", "", XpObjectEdit)
+    End Sub
 End Class
 
 ''' <summary>A record with attachments, as a module's documents have them (test data class).</summary>

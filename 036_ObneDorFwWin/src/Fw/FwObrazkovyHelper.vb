@@ -24,8 +24,22 @@ Public Class FwObrazkovyHelper
         XpObjectEdit = lXpObjectEdit
         JeZEditOkna = lJeZEditOkna
         typobjektu = ltypobjektu
-        ' The grid offers the pictures button at the end of its main bar.
-        If ParentPanel IsNot Nothing AndAlso ParentPanel.BarHlavny IsNot Nothing Then ParentPanel.ZapniBarButtonItemObrazky(ParentPanel.BarHlavny.ItemLinks.Count)
+    End Sub
+
+    ''' <summary>
+    ''' Gives the picture panel its pictures: the folder lCesta (its subfolder lakysubdir), the caption of the owner,
+    ''' whether records have a shared picture, the external HTML editor; the grid's Obrázky button goes to position
+    ''' poziciaIkonky of its main bar (negative: hidden).
+    ''' </summary>
+    Public Sub InitAsPanelObrazkov(ByVal lPanel As PanelPreObrazky, ByVal lakysubdir As String, ByVal lKomuToZobrazujem As String, ByVal lmamUniversal As Boolean, ByVal lCesta As String, ByVal lExternyEditorHTML As String, ByVal poziciaIkonky As Integer)
+        PanelObrazkov = lPanel
+        If lPanel IsNot Nothing Then lPanel.InicializePanel(oAplikaciaWin, lakysubdir, lKomuToZobrazujem, lmamUniversal, Me, lCesta, lExternyEditorHTML)
+        If ParentPanel IsNot Nothing AndAlso ParentPanel.BarHlavny IsNot Nothing Then ParentPanel.ZapniBarButtonItemObrazky(poziciaIkonky)
+    End Sub
+
+    ''' <summary>As above, for the panel of the pictures window already joined to this helper (EditObrazky).</summary>
+    Public Sub InitAsPanelObrazkov(ByVal lakysubdir As String, ByVal lKomuToZobrazujem As String, ByVal lmamUniversal As Boolean, ByVal lCesta As String, ByVal lExternyEditorHTML As String, ByVal poziciaIkonky As Integer)
+        InitAsPanelObrazkov(PanelObrazkov, lakysubdir, lKomuToZobrazujem, lmamUniversal, lCesta, lExternyEditorHTML, poziciaIkonky)
     End Sub
 
     ''' <summary>Opens (True) or closes (False) the pictures window.</summary>
