@@ -1,14 +1,14 @@
 ''' <summary>Test helpers for users, groups and rights: the System menu's windows as the program registers them.</summary>
 Partial Public NotInheritable Class ShellProstredie
 
-    Private Shared ReadOnly systemoveOkna As String() = {"BarSYSTEMSystemUzivatelia", "BarSYSTEMSystemSkupiny", "BarButtonItemWebIDX"}
+    Private Shared ReadOnly systemoveOkna As String() = {"BarSYSTEMSystemUzivatelia", "BarSYSTEMSystemSkupiny", "BarButtonItemWebID"}
 
     ''' <summary>Registers the System menu's users, groups and external access windows in bMDIMain.Okna as the program's main window does on its start.</summary>
     Public Sub RegistrujSystemoveOkna()
         OdregistrujSystemoveOkna()
         bMDIMain.Okna.Add("BarSYSTEMSystemUzivatelia", New bMDIMain.Okno(GetType(GridUzivatel), "Používatelia", Nothing, "-", Nothing, Nothing, Nothing))
         bMDIMain.Okna.Add("BarSYSTEMSystemSkupiny", New bMDIMain.Okno(GetType(GridUzivatelSkupina), "Skupiny používateľov", Nothing, "-", Nothing, Nothing, Nothing))
-        bMDIMain.Okna.Add("BarButtonItemWebIDX", New bMDIMain.Okno(GetType(GridExternyPristup), "Externé prístupy", Nothing, "ESW", Nothing, Nothing, Nothing))
+        bMDIMain.Okna.Add("BarButtonItemWebID", New bMDIMain.Okno(GetType(GridExternyPristup), "Externé prístupy", Nothing, "-", Nothing, Nothing, Nothing))
     End Sub
 
     Public Sub OdregistrujSystemoveOkna()
@@ -19,7 +19,7 @@ Partial Public NotInheritable Class ShellProstredie
 
     ''' <summary>An item of the main window's System menu by its designer name.</summary>
     Public Function PolozkaSystemu(okno As bMDIMain, meno As String) As DevExpress.XtraBars.BarItem
-        Return okno.BarSYSTEMSystem.ItemLinks.Cast(Of DevExpress.XtraBars.BarItemLink)().Select(Function(l) l.Item).First(Function(i) i.Name = meno)
+        Return okno.BarManagerMdi.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(i) i.Name = meno)
     End Function
 
     ''' <summary>The form of type T that the main window shows in one of its tabs (its control realized).</summary>
@@ -98,5 +98,43 @@ Partial Public NotInheritable Class ShellProstredie
     ''' <summary>A bar item of a grid panel by its designer name.</summary>
     Public Function TlacidloPanela(panel As uPanelGrid, meno As String) As DevExpress.XtraBars.BarItem
         Return panel.BarManagerGrid.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = meno)
+    End Function
+End Class
+
+Partial Public NotInheritable Class ShellProstredie
+    ''' <summary>A group of ordinary users with the rights catalogue at its defaults, and a user in it.</summary>
+    Public Function VytvorSkupinuSPouzivatelom(skupina As String, pouzivatel As String, Optional heslo As String = Nothing) As tUzivatel
+        Using uow As New UnitOfWorkSun(AppData)
+            Dim s As New tUzivatelSkupina(uow) With {.LoginMeno = skupina, .Meno = skupina, .TypUzivatel = eTypUzivatel.UzivatelSkupinaUroven0}
+            Opravnenie.InicializujOpravneniaSolo(s, uow)
+            Dim u As New tUzivatel(uow) With {.LoginMeno = pouzivatel, .Skupina = s, .Heslo = heslo}
+            uow.CommitChanges()
+        End Using
+        Return New UnitOfWorkSun(AppData).FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", pouzivatel))
+    End Function
+
+    ''' <summary>Focuses the row of a grid panel whose object passes the test.</summary>
+    Public Sub ZamerajRiadok(panel As uPanelGrid, test As Func(Of Object, Boolean))
+        Dim view = panel.GridView
+        For i = 0 To view.RowCount - 1
+            If test(view.GetRow(i)) Then
+                view.FocusedRowHandle = i
+                ' The child panels follow the row once the panel's refresh timer has ticked.
+                Dim koniec = Date.Now.AddMilliseconds(700)
+                While Date.Now < koniec
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(20)
+                End While
+                Return
+            End If
+        Next
+        Assert.Fail("no such row in " & panel.Name)
+    End Sub
+
+    ''' <summary>The right (its type's Id) as the user reads it afresh.</summary>
+    Public Function PristupPouzivatela(loginMeno As String, idOpravnenia As String) As ePristup
+        Using uow As New UnitOfWorkSun(AppData)
+            Return uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", loginMeno)).Pristup(idOpravnenia)
+        End Using
     End Function
 End Class
