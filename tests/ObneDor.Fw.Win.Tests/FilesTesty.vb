@@ -103,4 +103,152 @@ Public Class FilesTesty
             Assert.Contains("FTP prenos bol úspešný.", p.Hlasky)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The attachments of a record as the grid opens them (its Príloha cell: GridListDokument over the record's
+    ''' Prilohy, file panel uPanelGridFile): a file dropped on the panel becomes an attachment holding the file's
+    ''' bytes, name and size, saved with the record when the window closes.
+    ''' </summary>
+    <Fact>
+    Public Sub PrilohyZaznamu_PretiahnutySuborSaUlozi()
+        Using p As New ShellProstredie()
+            Dim subor = Path.Combine(p.Adresar, "zmluva.txt")
+            File.WriteAllText(subor, "Zmluva o dielo č. 7")
+            Dim oid As Guid
+            ' Logged in and initialised as the start does (rights of the user included).
+            p.PrihlasAInicializuj()
+            ' The tables of the test's module classes (the conversion leaves out classes of Fw.Win assemblies).
+            Using tvorba As New UnitOfWork(XpoDefault.GetDataLayer(p.AppData.SpolocneAppData.ConnectStringSun, DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema))
+                tvorba.UpdateSchema(GetType(tTestSpis), GetType(tTestPriloha))
+            End Using
+            Dim zdroj As New UnitOfWorkSun(p.AppData)
+            Dim spis As New tTestSpis(zdroj) With {.Nazov = "Zmluva"}
+            zdroj.CommitChanges()
+            oid = spis.Oid
+            Using f As New GridListDokument(p.AppWin, Point.Empty) With {.AktualnyRiadok = spis, .MozemComitovat = True}
+                Using KedSaOtvori(Of GridListDokument)(
+                    Sub(o)
+                        Try
+                            Dim panel = Prvok(Of uPanelGridFile)(o, "PanelGridPrilohy")
+                            panel.pp.DragDropPriloha(Nothing, {subor})
+                            Assert.Equal(1, panel.GridView.RowCount)
+                        Finally
+                            o.Close()
+                        End Try
+                    End Sub)
+                    f.ShowDialog()
+                End Using
+            End Using
+            Using uow As New UnitOfWorkSun(p.AppData)
+                Dim priloha = uow.GetObjectByKey(Of tTestSpis)(oid).Prilohy.Cast(Of tTestPriloha)().Single()
+                Assert.Equal("zmluva.txt", priloha.NazovSuboru)
+                Assert.Equal("txt", priloha.Pripona)
+                Assert.Equal("Zmluva o dielo č. 7", Text.Encoding.UTF8.GetString(priloha.Data))
+                Assert.Equal(New FileInfo(subor).Length, priloha.Velkost)
+            End Using
+        End Using
+    End Sub
+    ''' <summary>
+    ''' The pictures window of a record as a module opens it (EditObrazky with the module's picture helper, shown
+    ''' as a dialog, its panel given the folder by InitAsPanelObrazkov): the viewer lists the record's pictures from
+    ''' the pictures folder (files "PREFIX_*", "_" of the record's name standing as "-"), not those of other records;
+    ''' closing the window lets the panel go.
+    ''' </summary>
+    <Fact>
+    Public Sub ObrazkyZaznamu_OknoUkazeObrazkyZaznamu()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            Dim obrazky = Path.Combine(p.Adresar, "obrazky")
+            Dim adresar = Path.Combine(obrazky, "Karty")
+            Directory.CreateDirectory(adresar)
+            Using b As New Bitmap(8, 8)
+                b.Save(Path.Combine(adresar, "K-1_predok.png"), Imaging.ImageFormat.Png)
+                b.Save(Path.Combine(adresar, "K-1_zadok.png"), Imaging.ImageFormat.Png)
+                b.Save(Path.Combine(adresar, "K-2_predok.png"), Imaging.ImageFormat.Png)
+            End Using
+            Dim zaznam As New tTestSpis(New UnitOfWorkSun(p.AppData)) With {.Nazov = "K_1"}
+            Dim pomocnik As New TestObrazkovyHelper(p.AppWin, zaznam)
+            Dim nazvy As String() = Nothing
+            Using f As New EditObrazky(p.AppWin, pomocnik)
+                pomocnik.InitAsPanelObrazkov("Karty", "Karta", True, obrazky, "", -1)
+                Using KedSaOtvori(Of EditObrazky)(
+                    Sub(o)
+                        Try
+                            Dim prehliadac = VsetkyPrvky(o).OfType(Of UpanelObrazky)().First()
+                            nazvy = prehliadac.FileListN.Cast(Of ExplorerFile)().Select(Function(x) x.Text).ToArray()
+                        Finally
+                            o.Close()
+                        End Try
+                    End Sub)
+                    f.ShowDialog()
+                End Using
+            End Using
+            Assert.Equal({"K-1_predok.png", "K-1_zadok.png"}, nazvy)
+            Assert.Null(pomocnik.PanelObrazkov)
+        End Using
+    End Sub
+
+    Private Shared Function VsetkyPrvky(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(d) {d}.Concat(VsetkyPrvky(d)))
+    End Function
+End Class
+
+''' <summary>A module's picture helper (as ObrazkovyHelperKarty): the pictures of the edited record, by its name.</summary>
+Public Class TestObrazkovyHelper
+    Inherits FwObrazkovyHelper
+    Public Sub New(aplikaciaWin As AplikaciaWin, zaznam As tTestSpis)
+        MyBase.New(aplikaciaWin, Nothing, zaznam, True, GetType(tTestSpis))
+    End Sub
+    Public Overrides Sub ZobrazObrazkyVOkne()
+        MyBase.ZobrazObrazkyVOkne()
+        If PanelObrazkov IsNot Nothing Then PanelObrazkov.ZobrazObrazkyVOkne(DirectCast(XpObjectEdit, tTestSpis).Nazov, "", "", XpObjectEdit)
+    End Sub
+End Class
+
+''' <summary>A record with attachments, as a module's documents have them (test data class).</summary>
+<Persistent("tTestSpis")>
+Public Class tTestSpis
+    Inherits XPObjectObneDor
+    Public Sub New(session As Session)
+        MyBase.New(session)
+    End Sub
+    Public Overrides ReadOnly Property LogString As String
+        Get
+            Return Nazov
+        End Get
+    End Property
+    Private _nazov As String
+    Public Property Nazov As String
+        Get
+            Return _nazov
+        End Get
+        Set(value As String)
+            SetPropertyValue("Nazov", _nazov, value)
+        End Set
+    End Property
+    <Association("TestSpis-Prilohy", GetType(tTestPriloha))>
+    Public ReadOnly Property Prilohy As XPCollectionSun
+        Get
+            Return CType(GetCollection("Prilohy"), XPCollectionSun)
+        End Get
+    End Property
+End Class
+
+''' <summary>An attachment of tTestSpis (test data class).</summary>
+<Persistent("tTestPriloha")>
+Public Class tTestPriloha
+    Inherits tPrilohaNpBase
+    Public Sub New(session As Session)
+        MyBase.New(session)
+    End Sub
+    Private _spis As tTestSpis
+    <Association("TestSpis-Prilohy")>
+    Public Property Spis As tTestSpis
+        Get
+            Return _spis
+        End Get
+        Set(value As tTestSpis)
+            SetPropertyValue("Spis", _spis, value)
+        End Set
+    End Property
 End Class
