@@ -43,4 +43,70 @@ Public Class GridExportTesty
         End Using
     End Sub
 
+    ''' <summary>The grid report's template as a product ships it (the report folder's rpt_Grid.repx): a line per
+    ''' record with the region's name.</summary>
+    Private Shared Function SablonaReportu(p As ShellProstredie) As String
+        Dim subor = p.AppData.Cesty.DefaultDir(Cesty.eTypDefault.Report, EnumDefDir.GlobalnyAdresar) & "rpt_Grid.repx"
+        Using r As New DevExpress.XtraReports.UI.XtraReport()
+            Dim detail As New DevExpress.XtraReports.UI.DetailBand With {.HeightF = 20}
+            Dim popis As New DevExpress.XtraReports.UI.XRLabel With {.WidthF = 300, .HeightF = 20}
+            popis.DataBindings.Add("Text", Nothing, "Kraj")
+            detail.Controls.Add(popis)
+            r.Bands.Add(detail)
+            r.SaveLayout(subor)
+        End Using
+        Return subor
+    End Function
+
+    ''' <summary>Print (the grid's Tlač item, in the running program): the print choice (TlacUni) lists the common
+    ''' reports; Otvoriť on the grid report opens the report preview over the panel, whose document holds the grid's rows.</summary>
+    <Fact>
+    Public Sub Grid_TlacNahlad()
+        Using p As New ShellProstredie()
+            Dim ponuka As String() = Nothing
+            Dim text As String = Nothing
+            Dim lenOznaceneNavrh As Boolean
+            Dim sablona As String = Nothing
+            Try
+                p.Spusti(Sub(okno)
+                             p.NaplnOpravneniaPrihlaseneho()
+                             sablona = SablonaReportu(p)
+                             p.VytvorTabulky(GetType(tKraj), GetType(tZoznamStlpcov), GetType(tStlpec))
+                             GridPanelTesty.NaKrajoch(p, {"Nitriansky", "Košický"},
+                                Sub(f, panel)
+                                    UkazStlpce(panel)
+                                    Using KedSaOtvori(Of TlacUni)(
+                                        Sub(t)
+                                            Try
+                                                Dim zoznam = t.Controls.OfType(Of ListBox)().First()
+                                                ponuka = zoznam.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToArray()
+                                                zoznam.SelectedItem = "Tlačová zostava"
+                                                ' The report offers only the marked records; the user asks for all.
+                                                Dim lenOznacene = t.Controls.OfType(Of CheckBox)().First()
+                                                lenOznaceneNavrh = lenOznacene.Checked
+                                                lenOznacene.Checked = False
+                                                t.AcceptButton.PerformClick()
+                                                Using n = Application.OpenForms.OfType(Of frmReportPreview)().First()
+                                                    Dim ps = Prvok(Of DevExpress.XtraPrinting.Control.PrintControl)(n, "PrintControl1").PrintingSystem
+                                                    text = String.Join(vbLf, ps.Pages.Select(Function(s) s.GetText()))
+                                                    n.Close()
+                                                End Using
+                                            Finally
+                                                t.Close()
+                                            End Try
+                                        End Sub)
+                                        GridPanelTesty.Klik(panel, "BarSubItemTlac")
+                                    End Using
+                                End Sub)
+                         End Sub)
+            Finally
+                If sablona IsNot Nothing Then File.Delete(sablona)
+            End Try
+            Assert.Equal({"Opis prehľadu", "Tlačová zostava", "Karta záznamu"}, ponuka)
+            Assert.True(lenOznaceneNavrh)
+            Assert.Contains("Nitriansky", text)
+            Assert.Contains("Košický", text)
+        End Using
+    End Sub
+
 End Class

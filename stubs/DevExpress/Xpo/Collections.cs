@@ -169,7 +169,7 @@ namespace DevExpress.Xpo
 
     public partial class XPCollection : XPBaseCollection
     {
-        public XPCollection() { }
+        public XPCollection() { Session = XpoDefault.Session ?? new Session(); } // as the default session of a designer-made collection
         public XPCollection(IContainer container) { container?.Add(this); }
         public XPCollection(Type objType) : this(XpoDefault.Session, objType) { }
         public XPCollection(Type objType, CriteriaOperator theCriteria, params SortProperty[] sortProperties) : this(XpoDefault.Session, objType, theCriteria, sortProperties) { }
