@@ -108,7 +108,8 @@ namespace DevExpress.XtraEditors.Controls
         public EditorButtonCollection(object owner) { Owner = owner; }
         public object Owner { get; }
         public event CollectionChangeEventHandler CollectionChanged;
-        public EditorButton this[int index] => (EditorButton)List[index];
+        // A button edit holds its one default button until buttons are added: reading the first of none gives it.
+        public EditorButton this[int index] { get { if (index == 0 && List.Count == 0 && Owner is Repository.RepositoryItemButtonEdit) Add(new EditorButton()); return (EditorButton)List[index]; } }
         public int Add(EditorButton b) { b.Collection = this; var i = List.Add(b); b.Index = i; return i; }
         public void AddRange(EditorButton[] bs) { foreach (var b in bs) Add(b); }
         public void Insert(int index, EditorButton b) { b.Collection = this; List.Insert(index, b); Reindex(); }
