@@ -184,8 +184,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridOptionsHint OptionsHint { get; } = new GridOptionsHint();
         public GridOptionsNavigation OptionsNavigation { get; } = new GridOptionsNavigation();
         public GridOptionsDetail OptionsDetail { get; } = new GridOptionsDetail();
-        public new GridOptionsSelection OptionsSelection => (GridOptionsSelection)null ?? selectionOptions;
-        readonly GridOptionsSelection selectionOptions = new GridOptionsSelection();
+        public new GridOptionsSelection OptionsSelection => (GridOptionsSelection)base.OptionsSelection;
         public GridGroupSummaryItemCollection GroupSummary { get; } = new GridGroupSummaryItemCollection();
         public DrawFocusRectStyle FocusRectStyle { get; set; }
         public int IndicatorWidth { get; set; } = -1;

@@ -391,7 +391,8 @@ namespace DevExpress.XtraGrid.Views.Base
         public GridColumnCollection Columns { get; }
         public GridColumnSortInfoCollection SortInfo { get; }
         public ColumnViewOptionsView OptionsView2 { get; } = new ColumnViewOptionsView();
-        public ColumnViewOptionsSelection OptionsSelection { get; } = new ColumnViewOptionsSelection();
+        public ColumnViewOptionsSelection OptionsSelection => optionsSelection ?? (optionsSelection = this is Grid.GridView ? new Grid.GridOptionsSelection() : new ColumnViewOptionsSelection());
+        ColumnViewOptionsSelection optionsSelection; // a grid view's selection options are its view's own (one object)
         public ColumnViewOptionsFind OptionsFind { get; } = new ColumnViewOptionsFind();
         public ColumnViewOptionsFilter OptionsFilter { get; } = new ColumnViewOptionsFilter();
         public ColumnViewOptionsPrint OptionsPrint { get; } = new ColumnViewOptionsPrint();
