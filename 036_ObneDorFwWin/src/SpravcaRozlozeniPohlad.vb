@@ -392,7 +392,7 @@ Public Class SpravcaRozlozeniPohlad
                     End If
                     'end testovanie práv
 
-                    If jeSpolocnaDefinicia Or oPanel.oAplikaciaData.AktualnyUzivatel.Skupina.SpolocneNastavenia Then
+                    If jeSpolocnaDefinicia Or oPanel.oAplikaciaData.AktualnyUzivatel?.Skupina.SpolocneNastavenia Then
                         ' In hidden mode only the Administrátor login may store shared or
                         ' group-wide settings.
                         If oPanel.oAplikaciaData.NastaveniaFw.Global.SkrytyRezim = True AndAlso CType(oPanel.oAplikaciaData.AktualnyUzivatel, tUzivatelBase).LoginMeno <> My.Resources.Administrátor Then

@@ -413,7 +413,7 @@ Public Class StlpceHelper
     ''' allows it.
     ''' </summary>
     Function NemamOpravnenia(lTStlpec As tStlpec) As Boolean
-        If oAplikaciaData.AktualnyUzivatel.Pristup("IgnorovatOpravnenia") = ePristup.Povoleny Then Return False
+        If oAplikaciaData.AktualnyUzivatel?.Pristup("IgnorovatOpravnenia") = ePristup.Povoleny Then Return False
         If lTStlpec Is Nothing Then Return False
         Dim MamOpravnenie As Boolean = False
         If Data.GlobalData.OpravnenieZAtributu(lTStlpec) = False Then Return True

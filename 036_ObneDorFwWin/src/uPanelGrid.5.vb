@@ -509,13 +509,13 @@ Partial Public Class uPanelGrid
         BarButtonItemOpravaZleSumovanychStlpcov.Visibility = BarItemVisibility.Always
         ' The extra-options menu and Excel export appear only with PovolenyPristup for the named
         ' right; any other value hides them.
-        If oAplikaciaData.AktualnyUzivatel.Pristup("VolbaDalsie") = ePristup.PovolenyPristup Then
+        If oAplikaciaData.AktualnyUzivatel?.Pristup("VolbaDalsie") = ePristup.PovolenyPristup Then
             BarSubItemDalsie.Visibility = BarItemVisibility.Always
         Else
             BarSubItemDalsie.Visibility = BarItemVisibility.Never
         End If
 
-        If oAplikaciaData.AktualnyUzivatel.Pristup("ExportDoExcelu") = ePristup.PovolenyPristup Then
+        If oAplikaciaData.AktualnyUzivatel?.Pristup("ExportDoExcelu") = ePristup.PovolenyPristup Then
             BarButtonItemExportExcel.Visibility = BarItemVisibility.Always
         Else
             BarButtonItemExportExcel.Visibility = BarItemVisibility.Never
