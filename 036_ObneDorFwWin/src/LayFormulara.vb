@@ -420,7 +420,7 @@ Public Class LayFormulara
                 End If
 
             End If
-            If oAplikaciaData?.AktualnyUzivatel.Skupina.SpolocneNastavenia Or LFormulara.JeSpolocny Then
+            If oAplikaciaData?.AktualnyUzivatel?.Skupina.SpolocneNastavenia Or LFormulara.JeSpolocny Then
                 RestorDefault = False
             Else
                 RestorDefault = True
@@ -441,16 +441,16 @@ Public Class LayFormulara
                     If gView.DataSource IsNot Nothing Or gView.DataSource Is Nothing Then
                         Dim sNazovGridView As String = gView.Name
                         Dim xmlSubor As String = Adresar & "grv__" & NazovKontajnera & "_" & panGrid.Name & "_" & ctrlGrid.Name & "_" & sNazovGridView & ".xml"
-                        Dim xmlSubor_User As String = Adresar & "grv__" & NazovKontajnera & "_" & panGrid.Name & "_" & ctrlGrid.Name & "_" & sNazovGridView & "_" & LFormulara.oAplikaciaData?.AktualnyUzivatel.LoginMeno & ".xml"
+                        Dim xmlSubor_User As String = Adresar & "grv__" & NazovKontajnera & "_" & panGrid.Name & "_" & ctrlGrid.Name & "_" & sNazovGridView & "_" & LFormulara.oAplikaciaData?.AktualnyUzivatel?.LoginMeno & ".xml"
                         Dim xmlSubor_Nastav As String = Adresar & "grs__" & NazovKontajnera & "_" & panGrid.Name & "_" & ctrlGrid.Name & "_" & sNazovGridView & ".xml"
                         Dim xmlSubor_Texty As String = Adresar & "grn__" & NazovKontajnera & "_" & panGrid.Name & "_" & ctrlGrid.Name & "_" & sNazovGridView & ".xml"
                         ' In shared mode the control texts are kept per login. In personal
                         ' mode one grn__ file serves the folder.
-                        If LFormulara.oAplikaciaData?.AktualnyUzivatel.Skupina.SpolocneNastavenia Or LFormulara.JeSpolocny Then
-                            xmlSubor_Texty = Adresar & "grn__" & NazovKontajnera & "_" & panGrid.Name & "_" & ctrlGrid.Name & "_" & sNazovGridView & "_" & LFormulara.oAplikaciaData?.AktualnyUzivatel.LoginMeno & ".xml"
+                        If LFormulara.oAplikaciaData?.AktualnyUzivatel?.Skupina.SpolocneNastavenia Or LFormulara.JeSpolocny Then
+                            xmlSubor_Texty = Adresar & "grn__" & NazovKontajnera & "_" & panGrid.Name & "_" & ctrlGrid.Name & "_" & sNazovGridView & "_" & LFormulara.oAplikaciaData?.AktualnyUzivatel?.LoginMeno & ".xml"
                         End If
 
-                        If LFormulara.oAplikaciaData?.AktualnyUzivatel.Skupina.SpolocneNastavenia Or LFormulara.JeSpolocny Then
+                        If LFormulara.oAplikaciaData?.AktualnyUzivatel?.Skupina.SpolocneNastavenia Or LFormulara.JeSpolocny Then
                         End If
 
                         If lLayoutAction = LayoutAction.Save Then
@@ -487,7 +487,7 @@ Public Class LayFormulara
                                     End If
                                     SaveRestoreGridViewControlNastavenia(LayoutAction.Save, xmlSubor_Texty, panGrid, gView)
 
-                                    If LFormulara.oAplikaciaData?.AktualnyUzivatel.Skupina.SpolocneNastavenia Or LFormulara.JeSpolocny Then
+                                    If LFormulara.oAplikaciaData?.AktualnyUzivatel?.Skupina.SpolocneNastavenia Or LFormulara.JeSpolocny Then
                                         ' In shared mode each user also gets a data-only
                                         ' overlay named ..._{login}.xml. That overlay holds
                                         ' visual and data settings, so users can keep their
@@ -541,7 +541,7 @@ Public Class LayFormulara
 
                                 ' The per-user overlay is applied after the shared layout so
                                 ' that it wins. An overlay that fails to load is deleted.
-                                If LFormulara.oAplikaciaData?.AktualnyUzivatel.Skupina.SpolocneNastavenia Or LFormulara.JeSpolocny Then
+                                If LFormulara.oAplikaciaData?.AktualnyUzivatel?.Skupina.SpolocneNastavenia Or LFormulara.JeSpolocny Then
                                     If My.Computer.FileSystem.FileExists(xmlSubor_User) Then
                                         Try
                                             gView.GridControl.ForceInitialize()
