@@ -46,8 +46,9 @@ Partial Public Class Cesty
         Exe
         DefaultDir
         GridColumns
+        ' The name the grid panel saves its default columns' files under (read as GridColumns).
+        DC = GridColumns
         ZoznamNastaveniaPivot
-        DC
         DefSaund
         Wcf
         Reporty
@@ -160,11 +161,10 @@ Partial Public Class Cesty
     End Function
 
     ''' <summary>
-    ''' Predvolený priečinok daného druhu: spoločný (Default\druh\), alebo pre používateľa
-    ''' systému (Default\druh\User\meno\).
+    ''' Predvolený priečinok daného druhu: Default\druh\ pri programe, ten istý pre spoločný (Sys)
+    ''' aj lokálny (Usr, LocAppData), takže predvolené súbory dodané s programom sa nájdu pre oba.
     ''' </summary>
     Public Function DefaultDir(ByVal pTyp As eTypDefault, ByVal pKde As EnumDefDir) As String
-        If pKde = EnumDefDir.Usr Then Return Priecinok(Adresar, "Default", pTyp.ToString, "User", Environment.UserName)
         Return Priecinok(Adresar, "Default", pTyp.ToString)
     End Function
 

@@ -17,7 +17,7 @@ Public Class ShellProstrediaTesty
     End Sub
 
     ''' <summary>The list opened from the login dialog offers the environments; the one picked (Vybrať) comes back to the login.</summary>
-    <Fact(Skip:="Open: with nobody logged in the grid panel now reads the user Nothing-safe, but the list's view then holds only the hidden Oid column: PoInit finds no default column file DC_tDatoveProstredie.xml in the GridColumns default folder (uPanelGrid.7.vb:213 RestoreDefaultGridColumns, uPanelGrid.15.vb; the program's shipped DC_ files are not in the repo) and StlpceHelper.SetGridColumns only configures columns already in the view, so GridDatoveProstredia.vb:46 Columns(""XpoProvider"") is Nothing")>
+    <Fact>
     Public Sub ZoznamProstredi_VybraneProstredieSaVrati()
         Using p As New ShellProstredie()
             Dim sprava As New SpravaDatovehoProstredia(p.AppWin)
@@ -43,7 +43,7 @@ Public Class ShellProstrediaTesty
     ''' The list's Nový opens EditDatoveProstredieN for a new SQLite environment; saved, it is in the list of
     ''' environments. Its Oprava opens the same form on the focused environment and a changed name is kept.
     ''' </summary>
-    <Fact(Skip:="Open: as ZoznamProstredi_VybraneProstredieSaVrati - the list's view has no XpoProvider column without the shipped DC_tDatoveProstredie.xml (GridDatoveProstredia.vb:46) before its Nový/Oprava can be pressed")>
+    <Fact>
     Public Sub ZoznamProstredi_NoveAOpraveneProstredie()
         Using p As New ShellProstredie()
             Dim sprava As New SpravaDatovehoProstredia(p.AppWin)
@@ -54,7 +54,8 @@ Public Class ShellProstrediaTesty
                 Using editor = KedSaUkaze(Of EditDatoveProstredieN)(Sub(e)
                                                                  Prvok(Of Control)(e, "BTextNazov").Text = nazov
                                                                  Prvok(Of Control)(e, "BTextDatabaseName").Text = Path.Combine(p.Adresar, "nove.db")
-                                                                 e.AcceptButton.PerformClick()
+                                                                 e.ValidateChildren() ' the user leaves the fields for the OK button
+                                                                 Prvok(Of Button)(e, "BSimpleButton5").PerformClick()
                                                              End Sub),
                       zoznam = KedSaUkaze(Of GridDatoveProstrediaN)(Sub(f)
                                                                         Dim view = Prvok(Of uPanelGridDatoveProstredia)(f, "UPanelGridDatoveProstredia1").GridView

@@ -353,7 +353,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public virtual void SaveLayoutToXml(string xmlFile) => File.WriteAllText(xmlFile, SaveLayoutText());
         public virtual void SaveLayoutToXml(string xmlFile, OptionsLayoutBase options) => SaveLayoutToXml(xmlFile);
         public virtual void RestoreLayoutFromXml(string xmlFile) { if (File.Exists(xmlFile)) RestoreLayoutText(File.ReadAllText(xmlFile)); }
-        public virtual void RestoreLayoutFromXml(string xmlFile, OptionsLayoutBase options) => RestoreLayoutFromXml(xmlFile);
+        public virtual void RestoreLayoutFromXml(string xmlFile, OptionsLayoutBase options) { RestoreOptions = options as OptionsLayoutGrid; try { RestoreLayoutFromXml(xmlFile); } finally { RestoreOptions = null; } }
         public virtual void SaveLayoutToStream(Stream s) { var b = System.Text.Encoding.UTF8.GetBytes(SaveLayoutText()); s.Write(b, 0, b.Length); }
         public virtual void SaveLayoutToStream(Stream s, OptionsLayoutBase options) => SaveLayoutToStream(s);
         public virtual void RestoreLayoutFromStream(Stream s) { using (var r = new StreamReader(s, System.Text.Encoding.UTF8, true, 1024, true)) RestoreLayoutText(r.ReadToEnd()); }
@@ -745,7 +745,7 @@ namespace DevExpress.XtraGrid.Views.Base
             foreach (var e in x.Elements("Column"))
             {
                 var c = Columns.ColumnByName((string)e.Attribute("Name")) ?? Columns.ColumnByFieldName((string)e.Attribute("FieldName"));
-                if (c == null) { if (!OptionsLayout.Columns.AddNewColumns) continue; continue; }
+                if (c == null) { if ((RestoreOptions ?? OptionsLayout).Columns.RemoveOldColumns) continue; c = Columns.AddField((string)e.Attribute("FieldName")); c.Name = (string)e.Attribute("Name"); c.Caption = (string)e.Attribute("Caption"); }
                 c.VisibleIndex = (int)e.Attribute("VisibleIndex"); c.Width = (int)e.Attribute("Width");
                 if (Enum.TryParse<ColumnSortOrder>((string)e.Attribute("SortOrder"), out var so)) c.SortOrder = so;
             }
