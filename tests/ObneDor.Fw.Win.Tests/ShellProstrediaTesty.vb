@@ -74,4 +74,24 @@ Public Class ShellProstrediaTesty
             Assert.Equal(2, prostredia.Count)
         End Using
     End Sub
+
+    ''' <summary>The main window's System > Správa DP opens the same list (on an application of its own) with the logged-in environment in it.</summary>
+    <Fact>
+    Public Sub SystemSpravaDP_OtvoriZoznamProstredi()
+        Using p As New ShellProstredie()
+            Dim nazvy As New List(Of String)
+            p.Spusti(Sub(okno)
+                         p.NaplnOpravnenia()
+                         p.ObsluzFormu(Of GridDatoveProstrediaN)(Sub() p.PolozkaSystemu(okno, "BarSYSTEMSystemSpravaDP").PerformClick(),
+                                                                 Sub(f)
+                                                                     Dim view = Prvok(Of uPanelGridDatoveProstredia)(f, "UPanelGridDatoveProstredia1").GridView
+                                                                     For i = 0 To view.RowCount - 1
+                                                                         nazvy.Add(DirectCast(view.GetRow(i), tDatoveProstredie).Nazov)
+                                                                     Next
+                                                                     f.Close()
+                                                                 End Sub)
+                     End Sub)
+            Assert.Contains(p.AppData.AktualneDatoveProstredie.Nazov, nazvy)
+        End Using
+    End Sub
 End Class
