@@ -40,7 +40,7 @@ Public Class ShellProstrediaTesty
     End Sub
 
     ''' <summary>
-    ''' The list's Nový opens EditDatoveProstredieN for a new SQLite environment; saved, it is in the list of
+    ''' The list's Nový opens EditDatoveProstredieN, where SQLite is picked for a new environment; saved, it is in the list of
     ''' environments. Its Oprava opens the same form on the focused environment and a changed name is kept.
     ''' </summary>
     <Fact>
@@ -52,6 +52,7 @@ Public Class ShellProstrediaTesty
             For Each krok In {"BarButtonItemNovy", "BarButtonItemOprava"}
                 Dim nazov = If(krok = "BarButtonItemNovy", "Nove", "Premenovane")
                 Using editor = KedSaUkaze(Of EditDatoveProstredieN)(Sub(e)
+                                                                 If krok = "BarButtonItemNovy" Then Prvok(Of DevExpress.XtraEditors.BaseEdit)(e, "BLookUpEditXPOProvider").EditValue = e.lProvidre.First(Function(x) x.XpoProvider = eXPOProviders.SQLite)
                                                                  Prvok(Of Control)(e, "BTextNazov").Text = nazov
                                                                  Prvok(Of Control)(e, "BTextDatabaseName").Text = Path.Combine(p.Adresar, "nove.db")
                                                                  e.ValidateChildren() ' the user leaves the fields for the OK button
@@ -69,9 +70,9 @@ Public Class ShellProstrediaTesty
                 End Using
             Next
             sprava.UowDP.DropIdentityMap()
-            Dim prostredia = New XPCollectionSun(sprava.UowDP, GetType(tDatoveProstredie)).Cast(Of tDatoveProstredie)().Select(Function(d) d.Nazov).ToList()
-            Assert.Contains("Premenovane", prostredia)
+            Dim prostredia = New XPCollectionSun(sprava.UowDP, GetType(tDatoveProstredie)).Cast(Of tDatoveProstredie)().ToList()
             Assert.Equal(2, prostredia.Count)
+            Assert.Equal(eXPOProviders.SQLite, prostredia.Single(Function(d) d.Nazov = "Premenovane").XpoProvider)
         End Using
     End Sub
 
