@@ -30,14 +30,14 @@ Public Class FiltreRozlozeniaTesty
     End Sub
 
     ''' <summary>The filter written in the manager is kept as the grid type's named filter (tFiltre).</summary>
-    <Fact(Skip:="Open: the filter editor's text does not reach the bound filter record (tFiltre.ExpresionVyraz stays empty; its FilterString binding is not pulled on EndCurrentEdit/validation)")>
+    <Fact>
     Public Sub SpravaFiltrov_FilterSaUlozi()
         Using p As New ShellProstredie()
             p.PrihlasAInicializuj()
             FilterCezSpravu(p, "[Kraj] = 'Košický'", Sub(panel)
                                                       End Sub)
             Dim ulozene = New XPCollection(Of tFiltre)(New UnitOfWorkSun(p.AppData)).Select(Function(x) x.ExpresionVyraz).ToArray()
-            Assert.Contains("[Kraj] = 'Košický'", ulozene)
+            Assert.Contains(CriteriaOperator.Parse("[Kraj] = 'Košický'").ToString(), ulozene)
         End Using
     End Sub
 

@@ -369,7 +369,7 @@ namespace DevExpress.XtraBars
             var ed = Edit?.CreateEditor() ?? new XtraEditors.TextEdit();
             if (Edit != null) ed.Properties.Assign(Edit);
             ed.Width = EditWidth > 0 ? EditWidth : 100;
-            ed.EditValue = editValue;
+            RepositoryItem.syncFromBar = true; try { ed.EditValue = editValue; } finally { RepositoryItem.syncFromBar = false; }
             ed.EditValueChanged += (s, e) => EditValue = ed.EditValue;
             editors.Add(ed);
             var host = new ToolStripControlHost(ed) { AutoSize = false, Width = ed.Width + 2 };
