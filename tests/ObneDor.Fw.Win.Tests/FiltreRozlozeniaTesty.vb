@@ -43,7 +43,7 @@ Public Class FiltreRozlozeniaTesty
 
     ''' <summary>The grid's layout is saved when its window closes and restored when it opens again: a filter set
     ''' in the code-list grid is still on the next time the code list opens.</summary>
-    <Fact(Skip:="Open: the layout file the closing code-list window writes (ZakladneRozlozenie/grv__...GridView.xml) holds the grid's columns but no filter; the layout saved at close is not the view's state after the filter (deferred-restore / save path not traced)")>
+    <Fact>
     Public Sub Rozlozenie_FilterOstanePoZnovuOtvoreni()
         Using p As New ShellProstredie()
             p.PrihlasAInicializuj()
