@@ -61,4 +61,62 @@ Public Class FiltreRozlozeniaTesty
             Assert.Equal({vybrany}, znovu)
         End Using
     End Sub
+
+    ''' <summary>Registers the "more options" right (VolbaDalsie) as a product's catalogue does; the rights filled
+    ''' after it give it to the logged-in administrator.</summary>
+    Private Shared Sub PovolVolbyDalsie(p As ShellProstredie)
+        Using uow As New UnitOfWorkSun(p.AppData)
+            Opravnenie.VytvorTypOpravnenia(uow, eAplikaciaTyp.Data, "VolbaDalsie", "Ďalšie voľby", "Systém", ePristup.Povolené)
+            uow.CommitChanges()
+        End Using
+        Call New Konverzie(p.AppData, EcoSpustit.Vsetko).PoNaplnenieDatPoPoradi(True)
+        p.AppData.NacitajOpravnenieAktualnehoUzivatela(False)
+    End Sub
+
+    ''' <summary>Whether the grid gives each row's first cell the colour.</summary>
+    Private Shared Function RiadkySFarbou(panel As uPanelGrid, farba As Color) As Boolean()
+        Dim dgv = panel.GridControl.Controls.OfType(Of DataGridView)().First()
+        Dim farby As New List(Of Boolean)
+        Dim zapis As DataGridViewCellFormattingEventHandler = Sub(o, e) farby.Add(e.CellStyle.BackColor.ToArgb() = farba.ToArgb())
+        AddHandler dgv.CellFormatting, zapis
+        Try
+            For i = 0 To dgv.RowCount - 1
+                Dim hodnota = dgv.Rows(i).Cells(0).FormattedValue
+            Next
+        Finally
+            RemoveHandler dgv.CellFormatting, zapis
+        End Try
+        Return farby.ToArray()
+    End Function
+
+    ''' <summary>The style-condition editor opened from the grid's item (with the "more options" right): a condition
+    ''' added there (key column equal to a row's key, whole row, a colour) colours that row of the grid only.</summary>
+    <Fact>
+    Public Sub StyleCondition_GridZafarbiRiadok()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            PovolVolbyDalsie(p)
+            GridPanelTesty.NaKrajoch(p, {"Nitriansky", "Košický", "Trnavský"},
+                Sub(f, panel)
+                    Dim kluc = panel.GridView.GetRowCellValue(1, "Oid").ToString()
+                    panel.GridView.Columns("Oid").Visible = True ' the user shows the key column (a fresh environment's grid shows none)
+                    Using KedSaOtvori(Of EditStyleCondition)(
+                        Sub(s)
+                            Dim editor = Prvok(Of ExpressionConditionsEditor)(s, "ExpressionConditionsEditor1")
+                            Dim prvky = editor.Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.Cast(Of Control)()).ToArray()
+                            Dim vybery = prvky.OfType(Of ComboBox)().ToArray()
+                            vybery(0).SelectedItem = "Oid"
+                            vybery(1).SelectedItem = "Equal"
+                            prvky.OfType(Of TextBox)().First().Text = kluc
+                            prvky.OfType(Of CheckBox)().First().Checked = True
+                            prvky.OfType(Of Button)().First(Function(b) b.Text = "Farba").BackColor = Color.Orange
+                            prvky.OfType(Of Button)().First(Function(b) b.Text = "Pridať").PerformClick()
+                            s.Close()
+                        End Sub)
+                        GridPanelTesty.Klik(panel, "BarButtonItemStyleCondition")
+                    End Using
+                    Assert.Equal({False, True, False}, RiadkySFarbou(panel, Color.Orange))
+                End Sub)
+        End Using
+    End Sub
 End Class
