@@ -1,5 +1,6 @@
 ''' <summary>Filters and layouts of the generic grid panel (issue 5): the saved-filter manager (SpravaFiltrov),
-''' the filter editor (EditFilterSun), opened from the code-list grid as the program opens them.</summary>
+''' the filter editor (EditFilterSun), the grid's saved layout and its style conditions (EditStyleCondition), opened from
+''' the code-list grid as the program opens them.</summary>
 Public Class FiltreRozlozeniaTesty
 
     ''' <summary>Opens the filter manager from the grid's Filters item, writes the filter in its editor and presses OK.</summary>
@@ -89,8 +90,33 @@ Public Class FiltreRozlozeniaTesty
         Return farby.ToArray()
     End Function
 
+    ''' <summary>Opens the style-condition editor from the grid's item and adds there a whole-row condition (key column
+    ''' equal to the row's key, orange); the key column is shown (a fresh environment's grid shows none).</summary>
+    Private Shared Sub PridajPodmienku(panel As uPanelGrid, kluc As String)
+        panel.GridView.Columns("Oid").Visible = True
+        Using KedSaOtvori(Of EditStyleCondition)(
+            Sub(s)
+                Dim editor = Prvok(Of ExpressionConditionsEditor)(s, "ExpressionConditionsEditor1")
+                Dim prvky = editor.Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.Cast(Of Control)()).ToArray()
+                Dim vybery = prvky.OfType(Of ComboBox)().ToArray()
+                vybery(0).SelectedItem = "Oid"
+                vybery(1).SelectedItem = "Equal"
+                prvky.OfType(Of TextBox)().First().Text = kluc
+                prvky.OfType(Of CheckBox)().First().Checked = True
+                prvky.OfType(Of Button)().First(Function(b) b.Text = "Farba").BackColor = Color.Orange
+                prvky.OfType(Of Button)().First(Function(b) b.Text = "Pridať").PerformClick()
+                s.Close()
+            End Sub)
+            GridPanelTesty.Klik(panel, "BarButtonItemStyleCondition")
+        End Using
+    End Sub
+
+    Private Shared Function RiadkySKlucom(panel As uPanelGrid, kluc As String) As Boolean()
+        Return Enumerable.Range(0, panel.GridView.RowCount).Select(Function(i) panel.GridView.GetRowCellValue(i, "Oid").ToString() = kluc).ToArray()
+    End Function
+
     ''' <summary>The style-condition editor opened from the grid's item (with the "more options" right): a condition
-    ''' added there (key column equal to a row's key, whole row, a colour) colours that row of the grid only.</summary>
+    ''' added there colours the matching row of the grid only.</summary>
     <Fact>
     Public Sub StyleCondition_GridZafarbiRiadok()
         Using p As New ShellProstredie()
@@ -99,23 +125,30 @@ Public Class FiltreRozlozeniaTesty
             GridPanelTesty.NaKrajoch(p, {"Nitriansky", "Košický", "Trnavský"},
                 Sub(f, panel)
                     Dim kluc = panel.GridView.GetRowCellValue(1, "Oid").ToString()
-                    panel.GridView.Columns("Oid").Visible = True ' the user shows the key column (a fresh environment's grid shows none)
-                    Using KedSaOtvori(Of EditStyleCondition)(
-                        Sub(s)
-                            Dim editor = Prvok(Of ExpressionConditionsEditor)(s, "ExpressionConditionsEditor1")
-                            Dim prvky = editor.Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.Cast(Of Control)()).ToArray()
-                            Dim vybery = prvky.OfType(Of ComboBox)().ToArray()
-                            vybery(0).SelectedItem = "Oid"
-                            vybery(1).SelectedItem = "Equal"
-                            prvky.OfType(Of TextBox)().First().Text = kluc
-                            prvky.OfType(Of CheckBox)().First().Checked = True
-                            prvky.OfType(Of Button)().First(Function(b) b.Text = "Farba").BackColor = Color.Orange
-                            prvky.OfType(Of Button)().First(Function(b) b.Text = "Pridať").PerformClick()
-                            s.Close()
-                        End Sub)
-                        GridPanelTesty.Klik(panel, "BarButtonItemStyleCondition")
-                    End Using
+                    PridajPodmienku(panel, kluc)
                     Assert.Equal({False, True, False}, RiadkySFarbou(panel, Color.Orange))
+                End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>The condition is kept with the grid's layout when the window closes: the code list opened again
+    ''' colours the same row.</summary>
+    <Fact>
+    Public Sub StyleCondition_OstanePoZnovuOtvoreni()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            PovolVolbyDalsie(p)
+            Dim kluc As String = Nothing
+            GridPanelTesty.NaKrajoch(p, {"Nitriansky", "Košický", "Trnavský"},
+                Sub(f, panel)
+                    kluc = panel.GridView.GetRowCellValue(2, "Oid").ToString()
+                    PridajPodmienku(panel, kluc)
+                End Sub)
+            GridPanelTesty.NaKrajoch(p, {},
+                Sub(f, panel)
+                    panel.GridView.Columns("Oid").Visible = True
+                    Assert.Equal(RiadkySKlucom(panel, kluc), RiadkySFarbou(panel, Color.Orange))
+                    Assert.Contains(True, RiadkySKlucom(panel, kluc))
                 End Sub)
         End Using
     End Sub

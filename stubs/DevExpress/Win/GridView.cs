@@ -390,7 +390,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             if (OptionsView.EnableAppearanceEvenRow && e.RowIndex % 2 == 0) app.Combine(Appearance.EvenRow);
             if (OptionsView.EnableAppearanceOddRow && e.RowIndex % 2 == 1) app.Combine(Appearance.OddRow);
             app.Combine(c.AppearanceCell);
-            foreach (var fc in FormatConditions) if (fc.Enabled && (fc.ApplyToRow || fc.Column == c || fc.Column == null) && fc.Condition != FormatConditionEnum.Expression && fc.CheckValue(GetRowCellValue(e.RowIndex, fc.Column ?? c))) app.Combine(fc.Appearance);
+            foreach (var fc in FormatConditions) if (fc.Enabled && (fc.ApplyToRow || fc.Column == c || fc.Column == null || fc.Column.FieldName == c.FieldName) && fc.Condition != FormatConditionEnum.Expression && fc.CheckValue(GetRowCellValue(e.RowIndex, fc.Column ?? c))) app.Combine(fc.Appearance);
             RowStyle?.Invoke(this, new RowStyleEventArgs(e.RowIndex, app, GridRowCellState.Default));
             RowCellStyle?.Invoke(this, new RowCellStyleEventArgs(e.RowIndex, c, GridRowCellState.Default, app));
             if (app.Options.UseBackColor && !app.BackColor.IsEmpty) e.CellStyle.BackColor = app.BackColor;

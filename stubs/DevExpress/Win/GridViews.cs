@@ -735,6 +735,7 @@ namespace DevExpress.XtraGrid.Views.Base
             var x = new System.Xml.Linq.XElement("XtraSerializer", new System.Xml.Linq.XAttribute("version", "1.0"), new System.Xml.Linq.XAttribute("application", ViewName));
             foreach (var c in Columns) x.Add(new System.Xml.Linq.XElement("Column", new System.Xml.Linq.XAttribute("Name", c.Name ?? ""), new System.Xml.Linq.XAttribute("FieldName", c.FieldName ?? ""), new System.Xml.Linq.XAttribute("VisibleIndex", c.VisibleIndex), new System.Xml.Linq.XAttribute("Width", c.Width), new System.Xml.Linq.XAttribute("SortOrder", c.SortOrder), new System.Xml.Linq.XAttribute("Caption", c.Caption ?? "")));
             x.Add(new System.Xml.Linq.XElement("ActiveFilterString", ActiveFilterString));
+            x.Add(FormatConditionsToXml());
             return x.ToString();
         }
         protected override void RestoreLayoutText(string text)
@@ -750,6 +751,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 if (Enum.TryParse<ColumnSortOrder>((string)e.Attribute("SortOrder"), out var so)) c.SortOrder = so;
             }
             ActiveFilterString = (string)x.Element("ActiveFilterString") ?? "";
+            FormatConditionsFromXml(x.Element("FormatConditions"));
             OnDataChanged();
         }
     }
