@@ -165,7 +165,7 @@ Partial Public Class SqlManager
 
 	Private Function ServeroveDatabazy() As Boolean
 		' A database list exists only for Microsoft SQL and PostgreSQL.
-		Return nastrojeDb IsNot Nothing AndAlso (nastrojeDb.Engine = eSQLEngineType.Microsoft_SQL OrElse nastrojeDb.Engine = eSQLEngineType.PostgreSQL)
+		Return nastrojeDb IsNot Nothing AndAlso (nastrojeDb.Engine = eSQLEngineType.MSSQL OrElse nastrojeDb.Engine = eSQLEngineType.PostgreSQL)
 	End Function
 
 	Private Sub DatabazyRozbalit(sender As Object, e As EventArgs) Handles Databazy.DropDown

@@ -173,7 +173,7 @@ Partial Public Class SqlManager
 	' Lexer a parser SQL textu bez DB väzby.
 	Partial Public NotInheritable Class SqlScript
 
-		Public Shared Function Tokeny(ByVal pSql As String, Optional pEngine As eSQLEngineType = eSQLEngineType.UNDEFINED) As List(Of SqlToken)
+		Public Shared Function Tokeny(ByVal pSql As String, Optional pEngine As eSQLEngineType = eSQLEngineType.Other) As List(Of SqlToken)
 			Dim result As New List(Of SqlToken)
 			Dim i As Integer = 0
 			While i < pSql.Length
@@ -187,8 +187,8 @@ Partial Public Class SqlManager
 						i += 1
 					End While
 				ElseIf (c = "-"c AndAlso i + 1 < pSql.Length AndAlso pSql(i + 1) = "-"c AndAlso _
-						(pEngine <> eSQLEngineType.MariaDb OrElse (i + 2 >= pSql.Length OrElse Char.IsWhiteSpace(pSql(i + 2))))) OrElse _
-					   (c = "#"c AndAlso pEngine = eSQLEngineType.MariaDb) Then
+						(pEngine <> eSQLEngineType.MySQL OrElse (i + 2 >= pSql.Length OrElse Char.IsWhiteSpace(pSql(i + 2))))) OrElse _
+					   (c = "#"c AndAlso pEngine = eSQLEngineType.MySQL) Then
 					' "--" starts a line comment, but for MariaDb only when followed by whitespace
 					' or end of text; "#" starts one only for MariaDb. The comment stops before
 					' the LF, which then begins the next whitespace token.
@@ -219,7 +219,7 @@ Partial Public Class SqlManager
 						' A backslash skips the next character only for MariaDb, or for PostgreSql
 						' when the character before the opening quote is E. It never applies
 						' inside brackets, and only when a character follows.
-						If pSql(i) = "\"c AndAlso (pEngine = eSQLEngineType.MariaDb OrElse (pEngine = eSQLEngineType.PostgreSql AndAlso zaciatok > 0 AndAlso Char.ToUpperInvariant(pSql(zaciatok - 1)) = "E"c)) AndAlso c <> "["c AndAlso i + 1 < pSql.Length Then
+						If pSql(i) = "\"c AndAlso (pEngine = eSQLEngineType.MySQL OrElse (pEngine = eSQLEngineType.PostgreSql AndAlso zaciatok > 0 AndAlso Char.ToUpperInvariant(pSql(zaciatok - 1)) = "E"c)) AndAlso c <> "["c AndAlso i + 1 < pSql.Length Then
 							i += 2
 						ElseIf pSql(i) = uzatvaracia Then
 							i += 1

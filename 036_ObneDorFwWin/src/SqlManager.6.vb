@@ -60,7 +60,7 @@ Partial Public Class SqlManager
                                 pozicia = zaciatok
                                 Continue While
                             End If
-                        ElseIf pEngine = eSQLEngineType.MariaDB AndAlso Regex.IsMatch(riadok, "^DELIMITER\s+\S+\s*$", RegexOptions.IgnoreCase) Then
+                        ElseIf pEngine = eSQLEngineType.MySQL AndAlso Regex.IsMatch(riadok, "^DELIMITER\s+\S+\s*$", RegexOptions.IgnoreCase) Then
                             Pridaj(vrat, pSql, zaciatok, pozicia, pEngine)
                             ' The DELIMITER line belongs to no batch. The new delimiter applies
                             ' only to the text after it.
@@ -110,7 +110,7 @@ Partial Public Class SqlManager
                 zac += 1
             End While
             Dim prikaz = sql.Substring(zac, koniec - zac)
-            If Not Tokeny(prikaz, engine).Any(Function(t) t.Druh <> eSqlToken.Medzera AndAlso (t.Druh <> eSqlToken.Komentar OrElse engine = eSQLEngineType.MariaDB AndAlso t.Text.StartsWith("/*!", StringComparison.Ordinal)) AndAlso t.Text <> ";") Then Return
+            If Not Tokeny(prikaz, engine).Any(Function(t) t.Druh <> eSqlToken.Medzera AndAlso (t.Druh <> eSqlToken.Komentar OrElse engine = eSQLEngineType.MySQL AndAlso t.Text.StartsWith("/*!", StringComparison.Ordinal)) AndAlso t.Text <> ";") Then Return
             vrat.Add(New SqlDavka With {
                 .Text = prikaz,
                 .Zaciatok = zac,
@@ -128,13 +128,13 @@ Partial Public Class SqlManager
             Return zoznam.FirstOrDefault(Function(d) pozicia < d.Zaciatok OrElse pozicia <= d.Zaciatok + d.Text.Length)
         End Function
 
-        Public Shared Function PrveSlovo(sql As String, Optional engine As eSQLEngineType = eSQLEngineType.Nezadany) As String
+        Public Shared Function PrveSlovo(sql As String, Optional engine As eSQLEngineType = eSQLEngineType.Other) As String
             Dim token = Tokeny(sql, engine).FirstOrDefault(Function(x) x.Druh = eSqlToken.Slovo)
             ' An empty string is returned when there is no word token.
             Return If(token Is Nothing, "", token.Text.ToUpperInvariant())
         End Function
 
-        Public Shared Function Formatovat(sql As String, Optional engine As eSQLEngineType = eSQLEngineType.Nezadany) As String
+        Public Shared Function Formatovat(sql As String, Optional engine As eSQLEngineType = eSQLEngineType.Other) As String
             Dim sb As New StringBuilder
             ' Only word tokens are upper-cased, matched without regard to case. Strings and
             ' comments pass through unchanged.
@@ -202,13 +202,13 @@ Partial Public Class SqlManager
                 If Char.IsWhiteSpace(text(i)) Then
                     i += 1
                 ElseIf i + 1 < text.Length AndAlso text.Substring(i, 2) = "/*" Then
-                    If engine = eSQLEngineType.MariaDB AndAlso i + 2 < text.Length AndAlso text(i + 2) = "!"c Then Return True
+                    If engine = eSQLEngineType.MySQL AndAlso i + 2 < text.Length AndAlso text(i + 2) = "!"c Then Return True
                     Dim ksKon = text.IndexOf("*/", i + 2, StringComparison.Ordinal)
                     If ksKon < 0 Then Return False
                     i = ksKon + 2
                 ElseIf Not (i + 1 >= text.Length OrElse text.Substring(i, 2) <> "--" OrElse
-                            engine = eSQLEngineType.MariaDB AndAlso i + 2 <> text.Length AndAlso Not Char.IsWhiteSpace(text(i + 2))) OrElse
-                       engine = eSQLEngineType.MariaDB AndAlso text(i) = "#"c Then
+                            engine = eSQLEngineType.MySQL AndAlso i + 2 <> text.Length AndAlso Not Char.IsWhiteSpace(text(i + 2))) OrElse
+                       engine = eSQLEngineType.MySQL AndAlso text(i) = "#"c Then
                     Dim nl = text.IndexOf(ChrW(10), i)
                     ' A line comment with no newline runs to the end, so nothing follows.
                     If nl < 0 Then Return False

@@ -39,7 +39,7 @@ Partial Public Class SqlManager
         End Sub
 
         Public Sub NastavitDatabazuPriOtvoreni(databaza As String)
-            If Engine <> eSQLEngineType.eMariaDB AndAlso Engine <> eSQLEngineType.eSQLServer Then Exit Sub
+            If Engine <> eSQLEngineType.MySQL AndAlso Engine <> eSQLEngineType.MSSQL Then Exit Sub
             ' Must be set before the first use creates the connection. Engines other than MariaDB
             ' and SQL Server ignore it.
             If pripojenie IsNot Nothing Then Throw New InvalidOperationException("Databázu otvorenej session zmeňte SQL príkazom USE.")
@@ -102,7 +102,7 @@ Partial Public Class SqlManager
                     Using prikaz = NovyPrikaz(If(commit, "COMMIT", "ROLLBACK"), 60)
                         prikaz.ExecuteNonQuery()
                     End Using
-                    If Engine = eSQLEngineType.eMariaDB Then
+                    If Engine = eSQLEngineType.MySQL Then
                         Using prikaz = NovyPrikaz("SET autocommit=1", 60)
                             prikaz.ExecuteNonQuery()
                         End Using
@@ -181,7 +181,7 @@ Partial Public Class SqlManager
                 ' comments and dollar quotes.
                 If vstup.ZaciatokRiadka AndAlso uvodzovka = ChrW(0) AndAlso poznamka = 0 AndAlso dolar Is Nothing AndAlso Not poznRiadok Then
                     Dim klucove As String = vstup.Slovo()
-                    If engine = eSQLEngineType.eMariaDB AndAlso klucove.Equals("DELIMITER", StringComparison.OrdinalIgnoreCase) Then
+                    If engine = eSQLEngineType.MySQL AndAlso klucove.Equals("DELIMITER", StringComparison.OrdinalIgnoreCase) Then
                         Dim per As Match
                         per = System.Text.RegularExpressions.Regex.Match(vstup.RiadokText(), "^DELIMITER\s+(\S+)\s*$", RegexOptions.IgnoreCase)
                         If Not per.Success Then Throw New InvalidDataException($"Neplatný DELIMITER na riadku {vstup.Riadok}.")
@@ -193,7 +193,7 @@ Partial Public Class SqlManager
                         If delim.Length > 128 Then Throw New InvalidDataException("DELIMITER presahuje 128 znakov.")
                         sql.Clear() : vstup.PreskocRiadok() : riadok = vstup.Riadok : Continue Do
                     End If
-                    If engine = eSQLEngineType.eSQLServer AndAlso klucove.Equals("GO", StringComparison.OrdinalIgnoreCase) Then
+                    If engine = eSQLEngineType.MSSQL AndAlso klucove.Equals("GO", StringComparison.OrdinalIgnoreCase) Then
                         Dim go As Match
                         ' If the line is not a full GO line (e.g. "GO x"), matching fails and the
                         ' text is parsed as ordinary SQL.
@@ -219,7 +219,7 @@ Partial Public Class SqlManager
                     Dim uzaver As Char = If(uvodzovka = "["c, "]"c, uvodzovka)
                     ' In MariaDB a backslash takes the next character literally, so \' inside a
                     ' string does not close it.
-                    If znak = "\"c AndAlso engine = eSQLEngineType.eMariaDB AndAlso vstup.Peek(0) >= 0 Then
+                    If znak = "\"c AndAlso engine = eSQLEngineType.MySQL AndAlso vstup.Peek(0) >= 0 Then
                         sql.Append(vstup.Citat())
                     ElseIf znak = uzaver Then
                         ' A doubled closing character is an escape ('' or ]]) and stays inside the
@@ -239,7 +239,7 @@ Partial Public Class SqlManager
                 ElseIf poznamka > 0 Then
                     If vstup.JeText("*/") Then
                         sql.Append(vstup.Citat()).Append(vstup.Citat()) : poznamka -= 1
-                    ElseIf vstup.JeText("/*") AndAlso (engine = eSQLEngineType.eSQLServer OrElse engine = eSQLEngineType.ePostgreSQL) Then
+                    ElseIf vstup.JeText("/*") AndAlso (engine = eSQLEngineType.MSSQL OrElse engine = eSQLEngineType.PostgreSQL) Then
                         sql.Append(vstup.Citat()).Append(vstup.Citat()) : poznamka += 1
                     Else
                         sql.Append(vstup.Citat())
@@ -247,24 +247,24 @@ Partial Public Class SqlManager
                 Else
                     ' The pending SQLite word is handed to SQLiteSlovo before the delimiter test,
                     ' so a word ending right at the delimiter still updates sqliteZatvor.
-                    If engine = eSQLEngineType.eSQLite AndAlso Not Char.IsLetterOrDigit(znak) AndAlso znak <> "_"c Then SQLiteSlovo(slovo, cakaVysvetlenie, vtelo, sqliteZatvor)
+                    If engine = eSQLEngineType.SQLite AndAlso Not Char.IsLetterOrDigit(znak) AndAlso znak <> "_"c Then SQLiteSlovo(slovo, cakaVysvetlenie, vtelo, sqliteZatvor)
                     ' SQL Server never splits on the delimiter; only GO lines end a batch. While
                     ' sqliteZatvor is above zero, a delimiter inside the SQLite block does not end
                     ' the statement.
-                    If engine <> eSQLEngineType.eSQLServer AndAlso sqliteZatvor = 0 AndAlso vstup.JeText(delim) Then
+                    If engine <> eSQLEngineType.MSSQL AndAlso sqliteZatvor = 0 AndAlso vstup.JeText(delim) Then
                         Dim prikaz As String = sql.ToString()
                         If MaSql(prikaz, engine) Then Yield New SqlDavka With {.Text = prikaz, .Riadok = riadok}
                         sql.Clear()
                         ' Delimiter characters are consumed but not included in the batch text.
                         For i As Integer = 1 To delim.Length : vstup.Citat() : Next
                         riadok = vstup.Riadok : cakaVysvetlenie = False : vtelo = False : slovo.Clear() : Continue Do
-                    ElseIf znak = "'"c OrElse znak = """"c OrElse znak = "`"c OrElse (znak = "["c AndAlso (engine = eSQLEngineType.eSQLServer OrElse engine = eSQLEngineType.eSQLite)) Then
+                    ElseIf znak = "'"c OrElse znak = """"c OrElse znak = "`"c OrElse (znak = "["c AndAlso (engine = eSQLEngineType.MSSQL OrElse engine = eSQLEngineType.SQLite)) Then
                         uvodzovka = znak : sql.Append(vstup.Citat())
-                    ElseIf vstup.JeText("--") AndAlso (engine <> eSQLEngineType.eMariaDB OrElse vstup.Peek(2) < 0 OrElse Char.IsWhiteSpace(ChrW(vstup.Peek(2)))) OrElse (znak = "#"c AndAlso engine = eSQLEngineType.eMariaDB) Then
+                    ElseIf vstup.JeText("--") AndAlso (engine <> eSQLEngineType.MySQL OrElse vstup.Peek(2) < 0 OrElse Char.IsWhiteSpace(ChrW(vstup.Peek(2)))) OrElse (znak = "#"c AndAlso engine = eSQLEngineType.MySQL) Then
                         poznRiadok = True : sql.Append(vstup.Citat())
                     ElseIf vstup.JeText("/*") Then
                         poznamka = 1 : sql.Append(vstup.Citat()).Append(vstup.Citat())
-                    ElseIf znak = "$"c AndAlso engine = eSQLEngineType.ePostgreSQL Then
+                    ElseIf znak = "$"c AndAlso engine = eSQLEngineType.PostgreSQL Then
                         Dim modul As New StringBuilder("$")
                         Dim pocet As Integer = 1
                         Do While vstup.Peek(pocet) >= 0 AndAlso (Char.IsLetterOrDigit(ChrW(vstup.Peek(pocet))) OrElse vstup.Peek(pocet) = 95) AndAlso pocet <= 128
@@ -282,13 +282,13 @@ Partial Public Class SqlManager
                             sql.Append(vstup.Citat())
                         End If
                     Else
-                        If engine = eSQLEngineType.eSQLite AndAlso (Char.IsLetterOrDigit(znak) OrElse znak = "_"c) Then slovo.Append(znak)
+                        If engine = eSQLEngineType.SQLite AndAlso (Char.IsLetterOrDigit(znak) OrElse znak = "_"c) Then slovo.Append(znak)
                         sql.Append(vstup.Citat())
                     End If
                 End If
             Loop
             token.ThrowIfCancellationRequested()
-            If engine = eSQLEngineType.eSQLite Then SQLiteSlovo(slovo, cakaVysvetlenie, vtelo, sqliteZatvor)
+            If engine = eSQLEngineType.SQLite Then SQLiteSlovo(slovo, cakaVysvetlenie, vtelo, sqliteZatvor)
             If sql.Length > maxDlzka Then Throw New InvalidDataException("SQL príkaz presahuje povolenú veľkosť.")
             ' An unterminated line comment is accepted. An open quote, block comment, dollar quote
             ' or SQLite block is not.
