@@ -10,7 +10,7 @@ Public Class ZalohyServerTesty
     ''' MariaDB: the dump tool beside the program (mysqldump.exe) writes the database to a .sql file that the
     ''' backup packs into the zip in the chosen folder.
     ''' </summary>
-    <Fact(Skip:="Open: SunZaloha.Spust_Z runs mysqldump through a Windows batch file it writes (Zaloha.bat: chcp 1250, ""mysqldump.exe"" ... >file, del HELP.txt) and starts with Process.Start (shell execute). Mono 6.8 starts only files with the execute bit (Win32Exception 'Access denied' for the new Zaloha.bat) and its open-handler fallback looks xdg-open up but returns that error without starting it (seen in gdb here); no cmd.exe exists to read the batch either, so the dump never runs and HELP.txt, which the form waits for, is never deleted")>
+    <Fact(Skip:="Open: SunZaloha.Spust_Z reaches mysqldump only through a Windows batch file: it writes Zaloha.bat (chcp 1250, ""mysqldump.exe"" ... >file, del HELP.txt) and starts it with Process.Start (shell execute). Mono 6.8 starts only files with the execute bit (Win32Exception ""Access denied"" for the new Zaloha.bat, seen here) and its open-handler fallback looks xdg-open up but returns that error without starting it (seen in gdb); no cmd.exe reads the batch either. Up to that call the backup runs on the MariaDB environment (tool found beside the program, Backup enabled, command line built)")>
     Public Sub ZalohaZHlavnehoOkna_MariaDb_DumpVZipe()
         Using server = ServerDatabazy.MariaDb(), p As New ShellProstredie()
             ' The environment's account has a password: mysqldump gets it after -p (an empty one would make it ask).
@@ -27,14 +27,18 @@ Public Class ZalohyServerTesty
                              p.ObsluzFormu(Of FormZalohovanie)(
                                  Sub() ShellProstredie.KlikniMenu(okno, "BarButtonItemZalohaDatabazy"),
                                  Sub(f)
-                                     Dim adresar = Prvok(Of DevExpress.XtraEditors.ButtonEdit)(f, "BButtonEditAdresarEcoSunVFP")
-                                     adresar.Focus()
-                                     adresar.EditValue = ciel
-                                     Prvok(Of Button)(f, "btnZalohovat").Focus()
-                                     Prvok(Of Button)(f, "btnZalohovat").PerformClick()
-                                     ShellProstredie.Pockaj(Function() f.VysledokZalohovaniaJeTu <> "", 120)
-                                     vysledok = f.VysledokZalohovaniaJeTu
-                                     Prvok(Of Button)(f, "btnKoniec").PerformClick()
+                                     Try
+                                         Dim adresar = Prvok(Of DevExpress.XtraEditors.ButtonEdit)(f, "BButtonEditAdresarEcoSunVFP")
+                                         adresar.Focus()
+                                         adresar.EditValue = ciel
+                                         Prvok(Of Button)(f, "btnZalohovat").Focus()
+                                         Prvok(Of Button)(f, "btnZalohovat").PerformClick()
+                                         ShellProstredie.Pockaj(Function() f.VysledokZalohovaniaJeTu <> "", 120)
+                                         vysledok = f.VysledokZalohovaniaJeTu
+                                     Finally
+                                         Info.Cakaj(False, "")
+                                         f.Close()
+                                     End Try
                                  End Sub)
                          End Sub)
             Finally
