@@ -7,7 +7,7 @@ Imports Excel = Microsoft.Office.Interop.Excel
 ''' </summary>
 Public Class BiExcelTesty
 
-    <Fact(Skip:="Open: BiExcelHelper.DajExcel reaches Excel through Marshal.GetActiveObject (Mono: NotImplementedException, not the COMException it catches) and Activator.CreateInstance(Marshal.GetTypeFromCLSID(...)) (Mono: PlatformNotSupportedException); no ProgId/CLSID path leads these to the Excel.Application stand-in")>
+    <Fact(Skip:="Open: BiExcelHelper.DajExcel reaches Excel through Marshal.GetActiveObject (Mono: NotImplementedException, not the COMException it catches) and Activator.CreateInstance(Marshal.GetTypeFromCLSID(...)) (Mono: PlatformNotSupportedException); no ProgId/CLSID path leads these to the Excel.Application stand-in. It calls no CreateObject, and Mono's own (Interaction.CreateObject: ""Cannot create ActiveX component""; Type.GetTypeFromProgID: NotImplementedException ""Unmanaged activation is not supported"") consults no managed class either")>
     Public Sub BiExcelHelper_ZosityKontingencnaTabulka()
         Using p As New ShellProstredie()
             p.Spusti(Sub(okno)
