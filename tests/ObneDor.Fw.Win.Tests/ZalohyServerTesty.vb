@@ -54,6 +54,40 @@ Public Class ZalohyServerTesty
     End Sub
 
     ''' <summary>
+    ''' MariaDB: Backup is offered only while the dump tool lies beside the program (mysqldump.exe); without it
+    ''' the button is off and the reason names the missing tool.
+    ''' </summary>
+    <Fact>
+    Public Sub ZalohaZHlavnehoOkna_MariaDb_LenSNastrojomVedlaProgramu()
+        Using server = ServerDatabazy.MariaDb(), p As New ShellProstredie()
+            Dim nastroj = Path.Combine(Path.GetDirectoryName(GetType(SunZaloha).Assembly.Location), "mysqldump.exe")
+            Dim bezNastroja As Boolean = True, sNastrojom As Boolean = False, info As String = Nothing
+            p.Spusti(Sub(okno)
+                         p.PrepniNaServer(server, eXPOProviders.MySQL, "root", "")
+                         p.ObsluzFormu(Of FormZalohovanie)(Sub() ShellProstredie.KlikniMenu(okno, "BarButtonItemZalohaDatabazy"),
+                                                           Sub(f)
+                                                               bezNastroja = Prvok(Of Button)(f, "btnZalohovat").Enabled
+                                                               info = Prvok(Of Control)(f, "BLabelInfo").Text
+                                                               f.Close()
+                                                           End Sub)
+                         Spusti("ln", $"-sf /usr/bin/mysqldump ""{nastroj}""")
+                         Try
+                             p.ObsluzFormu(Of FormZalohovanie)(Sub() ShellProstredie.KlikniMenu(okno, "BarButtonItemZalohaDatabazy"),
+                                                               Sub(f)
+                                                                   sNastrojom = Prvok(Of Button)(f, "btnZalohovat").Enabled
+                                                                   f.Close()
+                                                               End Sub)
+                         Finally
+                             File.Delete(nastroj)
+                         End Try
+                     End Sub)
+            Assert.False(bezNastroja)
+            Assert.Contains(nastroj, info)
+            Assert.True(sNastrojom)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' PostgreSQL: the backup names the database and offers the tables to leave out, but has no tool for this
     ''' engine: Backup stays disabled with the reason, and closing keeps the settings row in the database.
     ''' </summary>
