@@ -1,5 +1,6 @@
 ''' <summary>Filters and layouts of the generic grid panel (issue 5): the saved-filter manager (SpravaFiltrov),
-''' the filter editor (EditFilterSun), opened from the code-list grid as the program opens them.</summary>
+''' the filter editor (EditFilterSun), the grid's saved layout and its style conditions (EditStyleCondition), opened from
+''' the code-list grid as the program opens them.</summary>
 Public Class FiltreRozlozeniaTesty
 
     ''' <summary>Opens the filter manager from the grid's Filters item, writes the filter in its editor and presses OK.</summary>
@@ -30,20 +31,20 @@ Public Class FiltreRozlozeniaTesty
     End Sub
 
     ''' <summary>The filter written in the manager is kept as the grid type's named filter (tFiltre).</summary>
-    <Fact(Skip:="Open: the filter editor's text does not reach the bound filter record (tFiltre.ExpresionVyraz stays empty; its FilterString binding is not pulled on EndCurrentEdit/validation)")>
+    <Fact>
     Public Sub SpravaFiltrov_FilterSaUlozi()
         Using p As New ShellProstredie()
             p.PrihlasAInicializuj()
             FilterCezSpravu(p, "[Kraj] = 'Košický'", Sub(panel)
                                                       End Sub)
             Dim ulozene = New XPCollection(Of tFiltre)(New UnitOfWorkSun(p.AppData)).Select(Function(x) x.ExpresionVyraz).ToArray()
-            Assert.Contains("[Kraj] = 'Košický'", ulozene)
+            Assert.Contains(CriteriaOperator.Parse("[Kraj] = 'Košický'").ToString(), ulozene)
         End Using
     End Sub
 
     ''' <summary>The grid's layout is saved when its window closes and restored when it opens again: a filter set
     ''' in the code-list grid is still on the next time the code list opens.</summary>
-    <Fact(Skip:="Open: the layout file the closing code-list window writes (ZakladneRozlozenie/grv__...GridView.xml) holds the grid's columns but no filter; the layout saved at close is not the view's state after the filter (deferred-restore / save path not traced)")>
+    <Fact>
     Public Sub Rozlozenie_FilterOstanePoZnovuOtvoreni()
         Using p As New ShellProstredie()
             p.PrihlasAInicializuj()
@@ -59,6 +60,96 @@ Public Class FiltreRozlozeniaTesty
             Dim znovu As String() = Nothing
             GridPanelTesty.NaKrajoch(p, {}, Sub(f, panel) znovu = GridPanelTesty.Riadky(panel, "Kraj"))
             Assert.Equal({vybrany}, znovu)
+        End Using
+    End Sub
+
+    ''' <summary>Registers the "more options" right (VolbaDalsie) as a product's catalogue does; the rights filled
+    ''' after it give it to the logged-in administrator.</summary>
+    Private Shared Sub PovolVolbyDalsie(p As ShellProstredie)
+        Using uow As New UnitOfWorkSun(p.AppData)
+            Opravnenie.VytvorTypOpravnenia(uow, eAplikaciaTyp.Data, "VolbaDalsie", "Ďalšie voľby", "Systém", ePristup.Povolené)
+            uow.CommitChanges()
+        End Using
+        Call New Konverzie(p.AppData, EcoSpustit.Vsetko).PoNaplnenieDatPoPoradi(True)
+        p.AppData.NacitajOpravnenieAktualnehoUzivatela(False)
+    End Sub
+
+    ''' <summary>Whether the grid gives each row's first cell the colour.</summary>
+    Private Shared Function RiadkySFarbou(panel As uPanelGrid, farba As Color) As Boolean()
+        Dim dgv = panel.GridControl.Controls.OfType(Of DataGridView)().First()
+        Dim farby As New List(Of Boolean)
+        Dim zapis As DataGridViewCellFormattingEventHandler = Sub(o, e) farby.Add(e.CellStyle.BackColor.ToArgb() = farba.ToArgb())
+        AddHandler dgv.CellFormatting, zapis
+        Try
+            For i = 0 To dgv.RowCount - 1
+                Dim hodnota = dgv.Rows(i).Cells(0).FormattedValue
+            Next
+        Finally
+            RemoveHandler dgv.CellFormatting, zapis
+        End Try
+        Return farby.ToArray()
+    End Function
+
+    ''' <summary>Opens the style-condition editor from the grid's item and adds there a whole-row condition (key column
+    ''' equal to the row's key, orange); the key column is shown (a fresh environment's grid shows none).</summary>
+    Private Shared Sub PridajPodmienku(panel As uPanelGrid, kluc As String)
+        panel.GridView.Columns("Oid").Visible = True
+        Using KedSaOtvori(Of EditStyleCondition)(
+            Sub(s)
+                Dim editor = Prvok(Of ExpressionConditionsEditor)(s, "ExpressionConditionsEditor1")
+                Dim prvky = editor.Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.Cast(Of Control)()).ToArray()
+                Dim vybery = prvky.OfType(Of ComboBox)().ToArray()
+                vybery(0).SelectedItem = "Oid"
+                vybery(1).SelectedItem = "Equal"
+                prvky.OfType(Of TextBox)().First().Text = kluc
+                prvky.OfType(Of CheckBox)().First().Checked = True
+                prvky.OfType(Of Button)().First(Function(b) b.Text = "Farba").BackColor = Color.Orange
+                prvky.OfType(Of Button)().First(Function(b) b.Text = "Pridať").PerformClick()
+                s.Close()
+            End Sub)
+            GridPanelTesty.Klik(panel, "BarButtonItemStyleCondition")
+        End Using
+    End Sub
+
+    Private Shared Function RiadkySKlucom(panel As uPanelGrid, kluc As String) As Boolean()
+        Return Enumerable.Range(0, panel.GridView.RowCount).Select(Function(i) panel.GridView.GetRowCellValue(i, "Oid").ToString() = kluc).ToArray()
+    End Function
+
+    ''' <summary>The style-condition editor opened from the grid's item (with the "more options" right): a condition
+    ''' added there colours the matching row of the grid only.</summary>
+    <Fact>
+    Public Sub StyleCondition_GridZafarbiRiadok()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            PovolVolbyDalsie(p)
+            GridPanelTesty.NaKrajoch(p, {"Nitriansky", "Košický", "Trnavský"},
+                Sub(f, panel)
+                    Dim kluc = panel.GridView.GetRowCellValue(1, "Oid").ToString()
+                    PridajPodmienku(panel, kluc)
+                    Assert.Equal({False, True, False}, RiadkySFarbou(panel, Color.Orange))
+                End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>The condition is kept with the grid's layout when the window closes: the code list opened again
+    ''' colours the same row.</summary>
+    <Fact>
+    Public Sub StyleCondition_OstanePoZnovuOtvoreni()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            PovolVolbyDalsie(p)
+            Dim kluc As String = Nothing
+            GridPanelTesty.NaKrajoch(p, {"Nitriansky", "Košický", "Trnavský"},
+                Sub(f, panel)
+                    kluc = panel.GridView.GetRowCellValue(2, "Oid").ToString()
+                    PridajPodmienku(panel, kluc)
+                End Sub)
+            GridPanelTesty.NaKrajoch(p, {},
+                Sub(f, panel)
+                    panel.GridView.Columns("Oid").Visible = True
+                    Assert.Equal(RiadkySKlucom(panel, kluc), RiadkySFarbou(panel, Color.Orange))
+                    Assert.Contains(True, RiadkySKlucom(panel, kluc))
+                End Sub)
         End Using
     End Sub
 End Class
