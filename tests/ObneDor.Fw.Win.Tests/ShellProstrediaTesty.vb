@@ -17,7 +17,7 @@ Public Class ShellProstrediaTesty
     End Sub
 
     ''' <summary>The list opened from the login dialog offers the environments; the one picked (Vybrať) comes back to the login.</summary>
-    <Fact(Skip:="Open: the list is opened with nobody logged in (from the login dialog; the System menu's Správa DP opens it on a fresh AplikaciaData), and its grid panel reads the current user's rights and settings on the way (uPanelGrid.5.vb:512, SpravcaRozlozeniPohlad.vb:395, StlpceHelper.vb:416 throw on no user; past them the grid has no XpoProvider column for GridDatoveProstredia.vb:46)")>
+    <Fact>
     Public Sub ZoznamProstredi_VybraneProstredieSaVrati()
         Using p As New ShellProstredie()
             Dim sprava As New SpravaDatovehoProstredia(p.AppWin)
@@ -40,10 +40,10 @@ Public Class ShellProstrediaTesty
     End Sub
 
     ''' <summary>
-    ''' The list's Nový opens EditDatoveProstredieN for a new SQLite environment; saved, it is in the list of
+    ''' The list's Nový opens EditDatoveProstredieN, where SQLite is picked for a new environment; saved, it is in the list of
     ''' environments. Its Oprava opens the same form on the focused environment and a changed name is kept.
     ''' </summary>
-    <Fact(Skip:="Open: as ZoznamProstredi_VybraneProstredieSaVrati - the list's grid panel stops with nobody logged in before its Nový/Oprava can be pressed")>
+    <Fact>
     Public Sub ZoznamProstredi_NoveAOpraveneProstredie()
         Using p As New ShellProstredie()
             Dim sprava As New SpravaDatovehoProstredia(p.AppWin)
@@ -52,9 +52,11 @@ Public Class ShellProstrediaTesty
             For Each krok In {"BarButtonItemNovy", "BarButtonItemOprava"}
                 Dim nazov = If(krok = "BarButtonItemNovy", "Nove", "Premenovane")
                 Using editor = KedSaUkaze(Of EditDatoveProstredieN)(Sub(e)
+                                                                 If krok = "BarButtonItemNovy" Then Prvok(Of DevExpress.XtraEditors.BaseEdit)(e, "BLookUpEditXPOProvider").EditValue = e.lProvidre.First(Function(x) x.XpoProvider = eXPOProviders.SQLite)
                                                                  Prvok(Of Control)(e, "BTextNazov").Text = nazov
                                                                  Prvok(Of Control)(e, "BTextDatabaseName").Text = Path.Combine(p.Adresar, "nove.db")
-                                                                 e.AcceptButton.PerformClick()
+                                                                 e.ValidateChildren() ' the user leaves the fields for the OK button
+                                                                 Prvok(Of Button)(e, "BSimpleButton5").PerformClick()
                                                              End Sub),
                       zoznam = KedSaUkaze(Of GridDatoveProstrediaN)(Sub(f)
                                                                         Dim view = Prvok(Of uPanelGridDatoveProstredia)(f, "UPanelGridDatoveProstredia1").GridView
@@ -68,9 +70,29 @@ Public Class ShellProstrediaTesty
                 End Using
             Next
             sprava.UowDP.DropIdentityMap()
-            Dim prostredia = New XPCollectionSun(sprava.UowDP, GetType(tDatoveProstredie)).Cast(Of tDatoveProstredie)().Select(Function(d) d.Nazov).ToList()
-            Assert.Contains("Premenovane", prostredia)
+            Dim prostredia = New XPCollectionSun(sprava.UowDP, GetType(tDatoveProstredie)).Cast(Of tDatoveProstredie)().ToList()
             Assert.Equal(2, prostredia.Count)
+            Assert.Equal(eXPOProviders.SQLite, prostredia.Single(Function(d) d.Nazov = "Premenovane").XpoProvider)
+        End Using
+    End Sub
+
+    ''' <summary>The main window's System > Správa DP opens the same list (on an application of its own) with the logged-in environment in it.</summary>
+    <Fact>
+    Public Sub SystemSpravaDP_OtvoriZoznamProstredi()
+        Using p As New ShellProstredie()
+            Dim nazvy As New List(Of String)
+            p.Spusti(Sub(okno)
+                         p.NaplnOpravnenia()
+                         p.ObsluzFormu(Of GridDatoveProstrediaN)(Sub() p.PolozkaSystemu(okno, "BarSYSTEMSystemSpravaDP").PerformClick(),
+                                                                 Sub(f)
+                                                                     Dim view = Prvok(Of uPanelGridDatoveProstredia)(f, "UPanelGridDatoveProstredia1").GridView
+                                                                     For i = 0 To view.RowCount - 1
+                                                                         nazvy.Add(DirectCast(view.GetRow(i), tDatoveProstredie).Nazov)
+                                                                     Next
+                                                                     f.Close()
+                                                                 End Sub)
+                     End Sub)
+            Assert.Contains(p.AppData.AktualneDatoveProstredie.Nazov, nazvy)
         End Using
     End Sub
 End Class

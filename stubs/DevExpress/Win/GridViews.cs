@@ -353,7 +353,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public virtual void SaveLayoutToXml(string xmlFile) => File.WriteAllText(xmlFile, SaveLayoutText());
         public virtual void SaveLayoutToXml(string xmlFile, OptionsLayoutBase options) => SaveLayoutToXml(xmlFile);
         public virtual void RestoreLayoutFromXml(string xmlFile) { if (File.Exists(xmlFile)) RestoreLayoutText(File.ReadAllText(xmlFile)); }
-        public virtual void RestoreLayoutFromXml(string xmlFile, OptionsLayoutBase options) => RestoreLayoutFromXml(xmlFile);
+        public virtual void RestoreLayoutFromXml(string xmlFile, OptionsLayoutBase options) { RestoreOptions = options as OptionsLayoutGrid; try { RestoreLayoutFromXml(xmlFile); } finally { RestoreOptions = null; } }
         public virtual void SaveLayoutToStream(Stream s) { var b = System.Text.Encoding.UTF8.GetBytes(SaveLayoutText()); s.Write(b, 0, b.Length); }
         public virtual void SaveLayoutToStream(Stream s, OptionsLayoutBase options) => SaveLayoutToStream(s);
         public virtual void RestoreLayoutFromStream(Stream s) { using (var r = new StreamReader(s, System.Text.Encoding.UTF8, true, 1024, true)) RestoreLayoutText(r.ReadToEnd()); }
@@ -736,6 +736,7 @@ namespace DevExpress.XtraGrid.Views.Base
             var x = new System.Xml.Linq.XElement("XtraSerializer", new System.Xml.Linq.XAttribute("version", "1.0"), new System.Xml.Linq.XAttribute("application", ViewName));
             foreach (var c in Columns) x.Add(new System.Xml.Linq.XElement("Column", new System.Xml.Linq.XAttribute("Name", c.Name ?? ""), new System.Xml.Linq.XAttribute("FieldName", c.FieldName ?? ""), new System.Xml.Linq.XAttribute("VisibleIndex", c.VisibleIndex), new System.Xml.Linq.XAttribute("Width", c.Width), new System.Xml.Linq.XAttribute("SortOrder", c.SortOrder), new System.Xml.Linq.XAttribute("Caption", c.Caption ?? "")));
             x.Add(new System.Xml.Linq.XElement("ActiveFilterString", ActiveFilterString));
+            x.Add(FormatConditionsToXml());
             return x.ToString();
         }
         protected override void RestoreLayoutText(string text)
@@ -746,11 +747,12 @@ namespace DevExpress.XtraGrid.Views.Base
             foreach (var e in x.Elements("Column"))
             {
                 var c = Columns.ColumnByName((string)e.Attribute("Name")) ?? Columns.ColumnByFieldName((string)e.Attribute("FieldName"));
-                if (c == null) { if (!OptionsLayout.Columns.AddNewColumns) continue; continue; }
+                if (c == null) { if ((RestoreOptions ?? OptionsLayout).Columns.RemoveOldColumns) continue; c = Columns.AddField((string)e.Attribute("FieldName")); c.Name = (string)e.Attribute("Name"); c.Caption = (string)e.Attribute("Caption"); }
                 c.VisibleIndex = (int)e.Attribute("VisibleIndex"); c.Width = (int)e.Attribute("Width");
                 if (Enum.TryParse<ColumnSortOrder>((string)e.Attribute("SortOrder"), out var so)) c.SortOrder = so;
             }
             ActiveFilterString = (string)x.Element("ActiveFilterString") ?? "";
+            FormatConditionsFromXml(x.Element("FormatConditions"));
             OnDataChanged();
         }
     }
