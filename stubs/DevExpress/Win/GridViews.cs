@@ -608,11 +608,13 @@ namespace DevExpress.XtraGrid.Views.Base
         protected virtual void SetFocusedRowHandle(int value, bool force)
         {
             if (value != GridControl.InvalidRowHandle && !IsValidRowHandle(value) && value >= 0) value = shown.Count - 1;
-            if (value == focusedRowHandle && !force) return;
+            // Focusing a row selects it alone, in multi-select too (there the focused row focused again is selected when
+            // nothing is, and a reload keeps a selection or else selects the focused row).
+            if (value == focusedRowHandle && !force) { if (OptionsSelection.MultiSelect && selected.Count == 0 && IsValidRowHandle(value)) SelectRow(value); return; }
             if (value != focusedRowHandle && BeforeLeaveRow != null && IsValidRowHandle(focusedRowHandle)) { var a = new RowAllowEventArgs(focusedRowHandle, true); BeforeLeaveRow(this, a); if (!a.Allow) return; }
             var prev = focusedRowHandle;
             focusedRowHandle = value;
-            if (!OptionsSelection.MultiSelect) { selected.Clear(); if (IsValidRowHandle(value)) selected.Add(value); }
+            if (!OptionsSelection.MultiSelect || !force || selected.Count == 0) { selected.Clear(); if (IsValidRowHandle(value)) selected.Add(value); }
             OnFocusedRowShown();
             if (prev != value)
             {
