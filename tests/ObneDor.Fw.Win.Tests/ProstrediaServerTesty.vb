@@ -56,4 +56,48 @@ Public Class ProstrediaServerTesty
             Assert.Equal("Administrátor", uzivatel.LoginMeno)
         End Using
     End Sub
+
+    ''' <summary>A server that does not answer: the form's connection test says so with the driver's reason; Zrušiť leaves the list as it was.</summary>
+    <Fact>
+    Public Sub NoveProstredie_ServerNeodpoveda_TestOdmietneAZrusenieNeulozi()
+        Using p As New ShellProstredie()
+            Dim sprava As New SpravaDatovehoProstredia(p.AppWin)
+            Assert.True(sprava.AutoStart(True, "", "", False))
+            Dim port As Integer
+            Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+            l.Start()
+            port = DirectCast(l.LocalEndpoint, Net.IPEndPoint).Port
+            l.Stop()
+            Dim hlasky As New List(Of String)
+            DevExpress.XtraEditors.XtraMessageBox.Answer = Function(text, caption, buttons)
+                                                               hlasky.Add(text)
+                                                               Return DialogResult.OK
+                                                           End Function
+            Try
+                Using editor = KedSaUkaze(Of EditDatoveProstredieN)(
+                    Sub(e)
+                        Prvok(Of DevExpress.XtraEditors.BaseEdit)(e, "BLookUpEditXPOProvider").EditValue = e.lProvidre.First(Function(x) x.XpoProvider = eXPOProviders.PostgreSQL)
+                        Prvok(Of Control)(e, "BTextNazov").Text = "Server"
+                        Prvok(Of Control)(e, "BTextServer").Text = "127.0.0.1"
+                        Prvok(Of Control)(e, "BTextDatabaseName").Text = "firma"
+                        Prvok(Of Control)(e, "BMemoEdit1").Text = "port=" & port
+                        e.ValidateChildren()
+                        Prvok(Of Button)(e, "BSimpleButton3").PerformClick() ' Test
+                        Prvok(Of Button)(e, "BSimpleButton4").PerformClick() ' Zrušiť
+                    End Sub),
+                      zoznam = KedSaUkaze(Of GridDatoveProstrediaN)(
+                    Sub(f)
+                        p.TlacidloPanela(Prvok(Of uPanelGridDatoveProstredia)(f, "UPanelGridDatoveProstredia1"), "BarButtonItemNovy").PerformClick()
+                        f.Close()
+                    End Sub)
+                    sprava.SpravujDatoveProstredia(sprava.PrihlaseneDatoveProstredie.DatoveProstredie)
+                End Using
+            Finally
+                DevExpress.XtraEditors.XtraMessageBox.Answer = Nothing
+            End Try
+            Assert.Contains("Connection refused", Assert.Single(hlasky))
+            sprava.UowDP.DropIdentityMap()
+            Assert.Single(New XPCollectionSun(sprava.UowDP, GetType(tDatoveProstredie)).Cast(Of tDatoveProstredie)())
+        End Using
+    End Sub
 End Class

@@ -520,9 +520,9 @@ namespace DevExpress.Xpo
         public void CreateObjectTypeRecords() { }
         public void CreateObjectTypeRecords(params XPClassInfo[] types) { }
         public void CreateObjectTypeRecords(params Assembly[] assemblies) { }
-        public void Connect() { var _ = DataLayer; }
+        public void Connect() { (DataLayer.ConnectionProvider as ConnectionProviderSql)?.OpenForConnect(); }
         public void Connect(AutoCreateOption option) { AutoCreateOption = option; Connect(); }
-        public void Disconnect() { if (disposeOnDisconnect != null) foreach (var d in disposeOnDisconnect) d?.Dispose(); disposeOnDisconnect = null; }
+        public void Disconnect() { if (disposeOnDisconnect != null) foreach (var d in disposeOnDisconnect) d?.Dispose(); disposeOnDisconnect = null; dataLayer = null; objectLayer = null; }
 
         // ---------- saving and deleting
         public virtual void Save(object theObject)
