@@ -16,7 +16,7 @@ Public Class ShellProstrediaTesty
         End Using
     End Sub
 
-    ''' <summary>The list opened from the login dialog offers the environments; the one picked (Vybrať) comes back to the login.</summary>
+    ''' <summary>The login dialog's Dátové prostredia opens the list of environments; the one picked there (Vybrať) is offered by the login, which logs into it.</summary>
     <Fact>
     Public Sub ZoznamProstredi_VybraneProstredieSaVrati()
         Using p As New ShellProstredie()
@@ -24,18 +24,28 @@ Public Class ShellProstrediaTesty
             Assert.True(sprava.AutoStart(True, "", "", False))
             Dim druhe As New tDatoveProstredie(sprava.UowDP) With {.Nazov = "Druhe", .XpoProvider = eXPOProviders.SQLite, .Databaza = Path.Combine(p.Adresar, "druhe.db")}
             sprava.UowDP.CommitChanges()
-            Using KedSaUkaze(Of GridDatoveProstrediaN)(
+            p.AppData.AplikaciaCfg.AutoLogin = False
+            Dim ponuknute As String = Nothing
+            Using zoznam = KedSaUkaze(Of GridDatoveProstrediaN)(
                 Sub(f)
                     Dim panel = Prvok(Of uPanelGridDatoveProstredia)(f, "UPanelGridDatoveProstredia1")
                     Dim view = panel.GridView
                     For i = 0 To view.RowCount - 1
                         If DirectCast(view.GetRow(i), tDatoveProstredie).Nazov = "Druhe" Then view.FocusedRowHandle = i
                     Next
-                    panel.BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = "BarButtonVyber2").PerformClick()
+                    p.TlacidloPanela(panel, "BarButtonVyber2").PerformClick()
+                End Sub),
+                  prihlasenie = KedSaUkaze(Of PrihlasovaciForm)(
+                Sub(f)
+                    f.ButtonProstredia.PerformClick()
+                    ponuknute = f.ComboProstredie.Text
+                    f.TextMeno.Text = "Administrátor"
+                    f.ButtonPrihlasit.PerformClick()
                 End Sub)
-                sprava.SpravujDatoveProstredia(sprava.PrihlaseneDatoveProstredie.DatoveProstredie)
+                Assert.True(p.AppWin.PrihlasenieUzivatela(p.AppWin, False))
             End Using
-            Assert.Equal("Druhe", sprava.Vybrany.Nazov)
+            Assert.Equal("Druhe", ponuknute)
+            Assert.Equal("Druhe", p.AppData.AktualneDatoveProstredie.Nazov)
         End Using
     End Sub
 
