@@ -152,7 +152,7 @@ Public Class EditFilterSun
 			Ulozit = SpravujFiltre.GetNazovFiltra(AktualnyNazovFiltra, AktualnyNazovZaznamu, luowFiltre)
 			If Ulozit Then
 				Dim AktualnyNovyZaznamFiltre As tFiltre = Nothing
-				VysledokUlozit = SpravujFiltre.SetNovejPolozky(AktualnyNovyZaznamFiltre, True, luowFiltre, AktualnyZaznamZoznamFiltrov, AktualnyZaznamFiltra_ExpresionVyraz, AktualnyNazovFiltra)
+				VysledokUlozit = SpravujFiltre.SetNovejPolozky(AktualnyNovyZaznamFiltre, True, luowFiltre, AktualnyZaznamZoznamFiltrov, FilterEditorControl1.FilterString, AktualnyNazovFiltra)
 				luowFiltre.CommitChanges()
 				Info.Oznam(String.Format(My.Resources._0_bol_uložený, AktualnyNazovFiltra))
 			Else
