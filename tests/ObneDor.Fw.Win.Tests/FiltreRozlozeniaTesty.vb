@@ -42,6 +42,50 @@ Public Class FiltreRozlozeniaTesty
         End Using
     End Sub
 
+    ''' <summary>Answers the next input box (a plain form with a text box and OK) with the text.</summary>
+    Private Shared Function KedSaOpyta(odpoved As String) As Timer
+        Dim sledovac As New Timer With {.Interval = 150}
+        AddHandler sledovac.Tick,
+            Sub()
+                Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType() Is GetType(Form) AndAlso x.Visible)
+                If f Is Nothing Then Return
+                sledovac.Stop()
+                f.Controls.OfType(Of TextBox)().First().Text = odpoved
+                f.Controls.OfType(Of Button)().First(Function(b) b.DialogResult = DialogResult.OK).PerformClick()
+            End Sub
+        sledovac.Start()
+        Return sledovac
+    End Function
+
+    ''' <summary>The grid's filter editor item opens the framework's filter editor (EditFilterSun, in place of the
+    ''' grid's own): Save filter stores the filter written in it, under the name given, as the grid type's named filter.</summary>
+    <Fact>
+    Public Sub EditFilter_UlozFilterUlozi()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            DevExpress.XtraEditors.XtraMessageBox.Answer = Function(t, c, b) DialogResult.OK
+            Try
+                GridPanelTesty.NaKrajoch(p, {"Nitriansky", "Košický"},
+                    Sub(f, panel)
+                        Using KedSaOtvori(Of EditFilterSun)(
+                            Sub(s)
+                                Prvok(Of DevExpress.XtraEditors.FilterEditorControl)(s, "FilterEditorControl1").FilterString = "[Kraj] = 'Košický'"
+                                Using KedSaOpyta("Východ")
+                                    Prvok(Of Button)(s, "BSimpleButton6").PerformClick()
+                                End Using
+                                s.Close()
+                            End Sub)
+                            GridPanelTesty.Klik(panel, "BarButtonItemEditorFiltra")
+                        End Using
+                    End Sub)
+            Finally
+                DevExpress.XtraEditors.XtraMessageBox.Answer = Nothing
+            End Try
+            Dim ulozene = New XPCollection(Of tFiltre)(New UnitOfWorkSun(p.AppData)).ToDictionary(Function(x) x.Nazov, Function(x) x.ExpresionVyraz)
+            Assert.Equal(CriteriaOperator.Parse("[Kraj] = 'Košický'").ToString(), ulozene("Východ"))
+        End Using
+    End Sub
+
     ''' <summary>The grid's layout is saved when its window closes and restored when it opens again: a filter set
     ''' in the code-list grid is still on the next time the code list opens.</summary>
     <Fact>

@@ -690,7 +690,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public void ClearFindFilter() => ApplyFindFilter("");
         public void ClearSorting() { foreach (var c in Columns) c.SortOrder = ColumnSortOrder.None; SortInfo.Clear(); OnSortChanged(); }
         public void ClearGrouping() { foreach (var c in Columns) c.GroupIndex = -1; }
-        public void ShowFilterEditor(GridColumn column) { }
+        public void ShowFilterEditor(GridColumn column) => UkazEditorFiltra(column);
         public void ShowFilterPopup(GridColumn column) { }
         public void ApplyColumnsFilter() => ColumnFilterChanged?.Invoke(this, EventArgs.Empty);
         public List<GridColumn> SortedColumns2 => Columns.Where(c => c.SortOrder != ColumnSortOrder.None).OrderBy(c => c.SortIndex).ToList();
