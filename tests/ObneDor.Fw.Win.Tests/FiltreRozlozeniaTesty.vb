@@ -196,4 +196,21 @@ Public Class FiltreRozlozeniaTesty
                 End Sub)
         End Using
     End Sub
+
+    ''' <summary>The window's place is kept with its layout (LayFormulara): the code list closed at a size opens at it again.</summary>
+    <Fact>
+    Public Sub Rozlozenie_VelkostOknaOstane()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            Dim prvy, znovu As Size
+            GridPanelTesty.NaKrajoch(p, {"Nitriansky"},
+                Sub(f, panel)
+                    prvy = f.Size
+                    f.Bounds = New Rectangle(40, 30, 640, 470)
+                End Sub)
+            GridPanelTesty.NaKrajoch(p, {}, Sub(f, panel) znovu = f.Size)
+            Assert.NotEqual(New Size(640, 470), prvy)
+            Assert.Equal(New Size(640, 470), znovu)
+        End Using
+    End Sub
 End Class
