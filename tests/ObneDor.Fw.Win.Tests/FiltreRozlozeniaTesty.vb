@@ -86,6 +86,27 @@ Public Class FiltreRozlozeniaTesty
         End Using
     End Sub
 
+    ''' <summary>Rename in the filter manager: the focused named filter takes the name given in the input box.</summary>
+    <Fact>
+    Public Sub SpravaFiltrov_Premenuje()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            GridPanelTesty.NaKrajoch(p, {"Nitriansky"},
+                Sub(f, panel)
+                    Using KedSaOtvori(Of SpravaFiltrov)(
+                        Sub(s)
+                            Using KedSaOpyta("Východ")
+                                Prvok(Of Button)(s, "BSimpleButton4").PerformClick()
+                            End Using
+                            s.Close()
+                        End Sub)
+                        GridPanelTesty.Klik(panel, "BarButtonSpravaFiltrov")
+                    End Using
+                End Sub)
+            Assert.Equal({"Východ"}, New XPCollection(Of tFiltre)(New UnitOfWorkSun(p.AppData)).Select(Function(x) x.Nazov).ToArray())
+        End Using
+    End Sub
+
     ''' <summary>The grid's layout is saved when its window closes and restored when it opens again: a filter set
     ''' in the code-list grid is still on the next time the code list opens.</summary>
     <Fact>
