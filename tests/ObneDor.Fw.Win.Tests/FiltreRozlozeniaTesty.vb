@@ -42,15 +42,18 @@ Public Class FiltreRozlozeniaTesty
         End Using
     End Sub
 
-    ''' <summary>Answers the next input box (a plain form with a text box and OK) with the text.</summary>
-    Private Shared Function KedSaOpyta(odpoved As String) As Timer
+    ''' <summary>Answers the next input boxes (a plain form with a text box and OK) with the texts, one each.</summary>
+    Private Shared Function KedSaOpyta(ParamArray odpovede As String()) As Timer
+        Dim zvysne As New Queue(Of String)(odpovede)
+        Dim posledny As Form = Nothing
         Dim sledovac As New Timer With {.Interval = 150}
         AddHandler sledovac.Tick,
             Sub()
-                Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType() Is GetType(Form) AndAlso x.Visible)
+                Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType() Is GetType(Form) AndAlso x.Visible AndAlso x IsNot posledny)
                 If f Is Nothing Then Return
-                sledovac.Stop()
-                f.Controls.OfType(Of TextBox)().First().Text = odpoved
+                posledny = f
+                If zvysne.Count = 1 Then sledovac.Stop()
+                f.Controls.OfType(Of TextBox)().First().Text = zvysne.Dequeue()
                 f.Controls.OfType(Of Button)().First(Function(b) b.DialogResult = DialogResult.OK).PerformClick()
             End Sub
         sledovac.Start()
@@ -83,6 +86,42 @@ Public Class FiltreRozlozeniaTesty
             End Try
             Dim ulozene = New XPCollection(Of tFiltre)(New UnitOfWorkSun(p.AppData)).ToDictionary(Function(x) x.Nazov, Function(x) x.ExpresionVyraz)
             Assert.Equal(CriteriaOperator.Parse("[Kraj] = 'Košický'").ToString(), ulozene("Východ"))
+        End Using
+    End Sub
+
+    ''' <summary>A name a filter of the type already has is refused (a warning) and asked again: the second filter
+    ''' saved under the same name is stored under the next name given, the first stays as it was.</summary>
+    <Fact>
+    Public Sub EditFilter_ObsadenyNazovSaOdmietne()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            DevExpress.XtraEditors.XtraMessageBox.Answer = Function(t, c, b) DialogResult.OK
+            Try
+                GridPanelTesty.NaKrajoch(p, {"Nitriansky", "Košický"},
+                    Sub(f, panel)
+                        Using KedSaOtvori(Of EditFilterSun)(
+                            Sub(s)
+                                Dim editor = Prvok(Of DevExpress.XtraEditors.FilterEditorControl)(s, "FilterEditorControl1")
+                                editor.FilterString = "[Kraj] = 'Košický'"
+                                Using KedSaOpyta("Východ")
+                                    Prvok(Of Button)(s, "BSimpleButton6").PerformClick()
+                                End Using
+                                editor.FilterString = "[Kraj] = 'Nitriansky'"
+                                Using KedSaOpyta("Východ", "Západ")
+                                    Prvok(Of Button)(s, "BSimpleButton6").PerformClick()
+                                End Using
+                                s.Close()
+                            End Sub)
+                            GridPanelTesty.Klik(panel, "BarButtonItemEditorFiltra")
+                        End Using
+                    End Sub)
+            Finally
+                DevExpress.XtraEditors.XtraMessageBox.Answer = Nothing
+            End Try
+            Dim ulozene = New XPCollection(Of tFiltre)(New UnitOfWorkSun(p.AppData)).ToDictionary(Function(x) x.Nazov, Function(x) x.ExpresionVyraz)
+            Assert.Equal(2, ulozene.Count)
+            Assert.Equal(CriteriaOperator.Parse("[Kraj] = 'Košický'").ToString(), ulozene("Východ"))
+            Assert.Equal(CriteriaOperator.Parse("[Kraj] = 'Nitriansky'").ToString(), ulozene("Západ"))
         End Using
     End Sub
 
