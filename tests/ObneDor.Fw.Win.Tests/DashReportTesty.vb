@@ -61,4 +61,78 @@ Public Class DashReportTesty
                      End Sub)
         End Using
     End Sub
+
+
+    ''' <summary>
+    ''' The dashboard choice DashUni, opened over a list's grid panel as the list's print choice TlacUni is
+    ''' (EditDetailParametre over a fresh SQL analysis; nothing in the parts opens DashUni itself), with the
+    ''' common entries first and a module's own report after them: the entry at index is chosen and opened.
+    ''' Gives the dashboard preview's data source rows and its layout file.
+    ''' </summary>
+    Private Shared Function OtvorZDashUni(p As ShellProstredie, index As Integer) As Tuple(Of Integer, String)
+        Dim vysledok As Tuple(Of Integer, String) = Nothing
+        Dim chyba As Exception = Nothing
+        p.NaplnOpravnenia()
+        Dim uow As New UnitOfWorkSun(p.AppData)
+        Dim k1 As New tKraj(uow) With {.Kraj = "Nitriansky", .KrajKod = "NR"}
+        Dim k2 As New tKraj(uow) With {.Kraj = "Žilinský", .KrajKod = "ZA"}
+        uow.CommitChanges()
+        Using KedSaOtvori(Of frmVyberZGridu)(
+            Sub(f)
+                Try
+                    Dim param As New EditDetailParametre With {.EditObject = New tAnalyzaSql(New UnitOfWorkSun(p.AppData)),
+                        .Commit = False, .EditMod = EditMod.Oprava, .AplikaciaWin = p.AppWin, .PanelGrid = Prvok(Of uPanelGrid)(f, "UPanelGridVyber")}
+                    Using s As New DashUni(param)
+                        s.CommonPrintReports = New Dictionary(Of String, ObjektTlace) From {
+                            {"Opis_prehľadu", New ObjektTlace("OpisGrid", True, True)},
+                            {"Dashboard_prehľadu", New ObjektTlace("dash_Grid", False, True)},
+                            {"Dashboard_záznamu", New ObjektTlace("dash_Zaznam", True, True)}}
+                        s.PrintReports = New Dictionary(Of String, ObjektTlace) From {{"Kraje_podľa_kódu", New ObjektTlace("Dashboard_KrajeKod", True, True)}}
+                        s.BarHlavny.Visible = False
+                        Dim zoznam = Prvok(Of bListBox)(s, "ListBox1")
+                        For Each kv In s.CommonPrintReports.Concat(s.PrintReports)
+                            zoznam.Items.Add(kv.Key.Replace("_", " "))
+                        Next
+                        s.Show()
+                        zoznam.SelectedIndex = index
+                        Prvok(Of Button)(s, "BSimpleButton1").PerformClick()
+                        Using n = Application.OpenForms.OfType(Of DashPreview)().Single()
+                            Application.DoEvents()
+                            Dim viewer = Prvok(Of DevExpress.DashboardWin.DashboardViewer)(n, "DashboardViewer1")
+                            vysledok = Tuple.Create(viewer.GetData(viewer.Dashboard.DataSources.Single()).Count,
+                                                    Prvok(Of uPanelDashboard)(n, "UPanelDashBoard1").SpravcaRozlozeni.AktualnyXmlSubor)
+                            n.Close()
+                        End Using
+                        s.Close()
+                    End Using
+                Catch ex As Exception
+                    chyba = ex
+                End Try
+                If Not f.IsDisposed Then f.Close()
+            End Sub)
+            AplikaciaWin.ZobrazGridZaTypTabuly(p.AppWin, GetType(tKraj), EditMod.Oprava)
+            Application.DoEvents()
+        End Using
+        If chyba IsNot Nothing Then Throw New Exception("check on the dashboard choice failed", chyba)
+        Return vysledok
+    End Function
+
+    <Fact>
+    Public Sub DashUni_DashboardGriduUkazeRiadkyZoznamu()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno) Assert.Equal(2, OtvorZDashUni(p, 1).Item1))
+        End Using
+    End Sub
+
+    ''' <summary>A module's own report (TlacDash through the application's dashboard type), marked rows only: the focused row.</summary>
+    <Fact>
+    Public Sub DashUni_VlastnyReportLenOznacenyRiadok()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno)
+                         Dim v = OtvorZDashUni(p, 3)
+                         Assert.Equal(1, v.Item1)
+                         Assert.Contains("Dashboard_KrajeKod", v.Item2)
+                     End Sub)
+        End Using
+    End Sub
 End Class
