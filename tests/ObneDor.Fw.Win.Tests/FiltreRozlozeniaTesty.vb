@@ -42,6 +42,110 @@ Public Class FiltreRozlozeniaTesty
         End Using
     End Sub
 
+    ''' <summary>Answers the next input boxes (a plain form with a text box and OK) with the texts, one each.</summary>
+    Private Shared Function KedSaOpyta(ParamArray odpovede As String()) As Timer
+        Dim zvysne As New Queue(Of String)(odpovede)
+        Dim posledny As Form = Nothing
+        Dim sledovac As New Timer With {.Interval = 150}
+        AddHandler sledovac.Tick,
+            Sub()
+                Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType() Is GetType(Form) AndAlso x.Visible AndAlso x IsNot posledny)
+                If f Is Nothing Then Return
+                posledny = f
+                If zvysne.Count = 1 Then sledovac.Stop()
+                f.Controls.OfType(Of TextBox)().First().Text = zvysne.Dequeue()
+                f.Controls.OfType(Of Button)().First(Function(b) b.DialogResult = DialogResult.OK).PerformClick()
+            End Sub
+        sledovac.Start()
+        Return sledovac
+    End Function
+
+    ''' <summary>The grid's filter editor item opens the framework's filter editor (EditFilterSun, in place of the
+    ''' grid's own): Save filter stores the filter written in it, under the name given, as the grid type's named filter.</summary>
+    <Fact>
+    Public Sub EditFilter_UlozFilterUlozi()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            DevExpress.XtraEditors.XtraMessageBox.Answer = Function(t, c, b) DialogResult.OK
+            Try
+                GridPanelTesty.NaKrajoch(p, {"Nitriansky", "Košický"},
+                    Sub(f, panel)
+                        Using KedSaOtvori(Of EditFilterSun)(
+                            Sub(s)
+                                Prvok(Of DevExpress.XtraEditors.FilterEditorControl)(s, "FilterEditorControl1").FilterString = "[Kraj] = 'Košický'"
+                                Using KedSaOpyta("Východ")
+                                    Prvok(Of Button)(s, "BSimpleButton6").PerformClick()
+                                End Using
+                                s.Close()
+                            End Sub)
+                            GridPanelTesty.Klik(panel, "BarButtonItemEditorFiltra")
+                        End Using
+                    End Sub)
+            Finally
+                DevExpress.XtraEditors.XtraMessageBox.Answer = Nothing
+            End Try
+            Dim ulozene = New XPCollection(Of tFiltre)(New UnitOfWorkSun(p.AppData)).ToDictionary(Function(x) x.Nazov, Function(x) x.ExpresionVyraz)
+            Assert.Equal(CriteriaOperator.Parse("[Kraj] = 'Košický'").ToString(), ulozene("Východ"))
+        End Using
+    End Sub
+
+    ''' <summary>A name a filter of the type already has is refused (a warning) and asked again: the second filter
+    ''' saved under the same name is stored under the next name given, the first stays as it was.</summary>
+    <Fact>
+    Public Sub EditFilter_ObsadenyNazovSaOdmietne()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            DevExpress.XtraEditors.XtraMessageBox.Answer = Function(t, c, b) DialogResult.OK
+            Try
+                GridPanelTesty.NaKrajoch(p, {"Nitriansky", "Košický"},
+                    Sub(f, panel)
+                        Using KedSaOtvori(Of EditFilterSun)(
+                            Sub(s)
+                                Dim editor = Prvok(Of DevExpress.XtraEditors.FilterEditorControl)(s, "FilterEditorControl1")
+                                editor.FilterString = "[Kraj] = 'Košický'"
+                                Using KedSaOpyta("Východ")
+                                    Prvok(Of Button)(s, "BSimpleButton6").PerformClick()
+                                End Using
+                                editor.FilterString = "[Kraj] = 'Nitriansky'"
+                                Using KedSaOpyta("Východ", "Západ")
+                                    Prvok(Of Button)(s, "BSimpleButton6").PerformClick()
+                                End Using
+                                s.Close()
+                            End Sub)
+                            GridPanelTesty.Klik(panel, "BarButtonItemEditorFiltra")
+                        End Using
+                    End Sub)
+            Finally
+                DevExpress.XtraEditors.XtraMessageBox.Answer = Nothing
+            End Try
+            Dim ulozene = New XPCollection(Of tFiltre)(New UnitOfWorkSun(p.AppData)).ToDictionary(Function(x) x.Nazov, Function(x) x.ExpresionVyraz)
+            Assert.Equal(2, ulozene.Count)
+            Assert.Equal(CriteriaOperator.Parse("[Kraj] = 'Košický'").ToString(), ulozene("Východ"))
+            Assert.Equal(CriteriaOperator.Parse("[Kraj] = 'Nitriansky'").ToString(), ulozene("Západ"))
+        End Using
+    End Sub
+
+    ''' <summary>Rename in the filter manager: the focused named filter takes the name given in the input box.</summary>
+    <Fact>
+    Public Sub SpravaFiltrov_Premenuje()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            GridPanelTesty.NaKrajoch(p, {"Nitriansky"},
+                Sub(f, panel)
+                    Using KedSaOtvori(Of SpravaFiltrov)(
+                        Sub(s)
+                            Using KedSaOpyta("Východ")
+                                Prvok(Of Button)(s, "BSimpleButton4").PerformClick()
+                            End Using
+                            s.Close()
+                        End Sub)
+                        GridPanelTesty.Klik(panel, "BarButtonSpravaFiltrov")
+                    End Using
+                End Sub)
+            Assert.Equal({"Východ"}, New XPCollection(Of tFiltre)(New UnitOfWorkSun(p.AppData)).Select(Function(x) x.Nazov).ToArray())
+        End Using
+    End Sub
+
     ''' <summary>The grid's layout is saved when its window closes and restored when it opens again: a filter set
     ''' in the code-list grid is still on the next time the code list opens.</summary>
     <Fact>
@@ -150,6 +254,23 @@ Public Class FiltreRozlozeniaTesty
                     Assert.Equal(RiadkySKlucom(panel, kluc), RiadkySFarbou(panel, Color.Orange))
                     Assert.Contains(True, RiadkySKlucom(panel, kluc))
                 End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>The window's place is kept with its layout (LayFormulara): the code list closed at a size opens at it again.</summary>
+    <Fact>
+    Public Sub Rozlozenie_VelkostOknaOstane()
+        Using p As New ShellProstredie()
+            p.PrihlasAInicializuj()
+            Dim prvy, znovu As Size
+            GridPanelTesty.NaKrajoch(p, {"Nitriansky"},
+                Sub(f, panel)
+                    prvy = f.Size
+                    f.Bounds = New Rectangle(40, 30, 640, 470)
+                End Sub)
+            GridPanelTesty.NaKrajoch(p, {}, Sub(f, panel) znovu = f.Size)
+            Assert.NotEqual(New Size(640, 470), prvy)
+            Assert.Equal(New Size(640, 470), znovu)
         End Using
     End Sub
 End Class
