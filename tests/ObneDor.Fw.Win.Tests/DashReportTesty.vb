@@ -1,3 +1,5 @@
+Imports DevExpress.XtraReports.UI
+
 ''' <summary>
 ''' Dashboards and reports (issue 5, analytics and documents): the dashboard designer opened from the dashboard
 ''' panel, the universal dashboard form, and the report base form.
@@ -132,6 +134,86 @@ Public Class DashReportTesty
                          Dim v = OtvorZDashUni(p, 3)
                          Assert.Equal(1, v.Item1)
                          Assert.Contains("Dashboard_KrajeKod", v.Item2)
+                     End Sub)
+        End Using
+    End Sub
+
+
+    ''' <summary>
+    ''' A price list as the report base form _frmReport takes it (nothing in the parts opens or inherits the form):
+    ''' the layout a designer saved in the environment's reports folder (one label per row), and the data.
+    ''' </summary>
+    Private Shared Function Cennik(p As ShellProstredie) As DataTable
+        Dim navrh As New XtraReport With {.Name = "Cennik"}
+        Dim detail As New DetailBand With {.Name = "Detail", .HeightF = 25}
+        Dim stitok As New XRLabel With {.Name = "Nazov"}
+        stitok.DataBindings.Add("Text", Nothing, "Nazov")
+        detail.Controls.Add(stitok)
+        navrh.Bands.Add(detail)
+        navrh.SaveLayout(Path.Combine(p.AppData.Cesty.ReportsFolder, "Cennik.repx"))
+        Dim t As New DataTable()
+        t.Columns.Add("Nazov", GetType(String))
+        t.Columns.Add("Cena", GetType(Integer))
+        For i = 1 To 100
+            t.Rows.Add("Tovar " & i, i * 1000 + 5)
+        Next
+        Return t
+    End Function
+
+    ''' <summary>The form's overview button previews the report's pages; gives their text.</summary>
+    Private Shared Function Prehlad(f As _frmReport) As String
+        Dim texty As String = Nothing
+        Using KedSaOtvori(Of DevExpress.XtraPrinting.Preview.PrintPreviewFormEx)(
+            Sub(n)
+                texty = String.Join(vbLf, n.PrintingSystem.Pages.Select(Function(s) s.GetText()))
+                n.Close()
+            End Sub)
+            Prvok(Of Button)(f, "BSimpleButtonPrehlad").PerformClick()
+        End Using
+        Return texty
+    End Function
+
+    <Fact>
+    Public Sub FrmReport_PrehladZobraziStranySDatami()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno)
+                         Dim report As New XtraReport With {.DataSource = Cennik(p)}
+                         Using f As New _frmReport(p.AppWin, report, "Cennik.repx")
+                             f.Show()
+                             Dim texty = Prehlad(f)
+                             f.Close()
+                             Assert.True(report.Pages.Count > 1)
+                             Assert.Contains("Tovar 1" & vbLf, texty)
+                             Assert.Contains("Tovar 100", texty)
+                         End Using
+                     End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>The edit button: a change saved in the designer goes to the report's file and into its preview.</summary>
+    <Fact>
+    Public Sub FrmReport_UlozenaUpravaVNahlade()
+        Using p As New ShellProstredie()
+            p.Spusti(Sub(okno)
+                         Dim subor = Path.Combine(Application.StartupPath, "Cennik.repx")
+                         Using f As New _frmReport(p.AppWin, New XtraReport With {.DataSource = Cennik(p)}, "Cennik.repx")
+                             f.Show()
+                             Using KedSaOtvori(Of DevExpress.XtraReports.UserDesigner.XRDesignFormEx)(
+                                 Sub(d)
+                                     Dim cena As New XRLabel With {.Name = "Cena", .LeftF = 200}
+                                     cena.DataBindings.Add("Text", Nothing, "Cena")
+                                     d.DesignPanel.Report.Bands("Detail").Controls.Add(cena)
+                                     d.DesignPanel.ExecCommand(DevExpress.XtraReports.UserDesigner.ReportCommand.SaveFile)
+                                     d.Close()
+                                 End Sub)
+                                 Prvok(Of Button)(f, "BSimpleButtonUprava").PerformClick()
+                             End Using
+                             Dim texty = Prehlad(f)
+                             f.Close()
+                             Assert.Contains("Cena", File.ReadAllText(subor))
+                             File.Delete(subor)
+                             Assert.Contains("7005", texty)
+                         End Using
                      End Sub)
         End Using
     End Sub
