@@ -17,6 +17,10 @@ Public Class DashReportTesty
         Return helper
     End Function
 
+    ''' <summary>
+    ''' The dashboard designer DashDesigner, opened by the designer button of a BI overview's dashboard panel (as in
+    ''' DashboardTesty): a grid added and saved lands in the panel's layout file, which the panel then shows.
+    ''' </summary>
     <Fact>
     Public Sub DashDesigner_ZPaneluPridaPolozkuDoRozlozenia()
         Using p As New ShellProstredie()
@@ -25,12 +29,6 @@ Public Class DashReportTesty
                          Dim helper = BiHelper()
                          ' A grid name of its own: the layouts are kept beside the program, from run to run.
                          Dim nazov = "Navrh" & Guid.NewGuid().ToString("N")
-                         ' A first preview writes the overview's layout on closing; the designer edits that file.
-                         Using f As New DashPreview(p.AppWin, helper, "BI 1 Predaj", "Predaj", nazov, "Obchod", False)
-                             f.Show()
-                             Application.DoEvents()
-                             f.Close()
-                         End Using
                          Using f As New DashPreview(p.AppWin, helper, "BI 1 Predaj", "Predaj", nazov, "Obchod", False)
                              f.Show()
                              Application.DoEvents()
@@ -38,7 +36,7 @@ Public Class DashReportTesty
                              Dim subor = panel.SpravcaRozlozeni.AktualnyXmlSubor
                              Dim chyba As Exception = Nothing
                              ' The designer adds a grid over the overview's data and saves.
-                             KedSaOtvori(Of DashDesigner)(
+                             Using KedSaOtvori(Of DashDesigner)(
                                  Sub(d)
                                      Try
                                          Dim ribbon = Prvok(Of DevExpress.XtraBars.Ribbon.RibbonControl)(d, "RibbonControl1")
@@ -49,7 +47,8 @@ Public Class DashReportTesty
                                      End Try
                                      d.Close()
                                  End Sub)
-                             panel.BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(i) i.Name = "BarButtonNavrhar").PerformClick()
+                                 panel.BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(i) i.Name = "BarButtonNavrhar").PerformClick()
+                             End Using
                              If chyba IsNot Nothing Then Throw chyba
                              Assert.Contains("<Grid ", File.ReadAllText(subor))
                              ' The panel loads the saved layout: the new grid shows the overview's rows.
@@ -63,7 +62,6 @@ Public Class DashReportTesty
                      End Sub)
         End Using
     End Sub
-
 
     ''' <summary>
     ''' The dashboard choice DashUni, opened over a list's grid panel as the list's print choice TlacUni is
@@ -137,7 +135,6 @@ Public Class DashReportTesty
                      End Sub)
         End Using
     End Sub
-
 
     ''' <summary>
     ''' A price list as the report base form _frmReport takes it (nothing in the parts opens or inherits the form):
