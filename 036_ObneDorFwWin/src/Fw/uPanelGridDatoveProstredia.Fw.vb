@@ -3,16 +3,21 @@ Partial Public Class uPanelGridDatoveProstredia
     ''' <summary>
     ''' Nový and Oprava of the environments' list: an environment is no XPObjectObneDor, so the grid's own
     ''' opener stops; it opens in EditDatoveProstredieN (as ImportVFPDatProstredia does) over the panel's
-    ''' unit of work, which the form commits, and the list is read again.
+    ''' unit of work, which the form commits, and the list is read again. A panel over another edit form
+    ''' (the logged-in environments) keeps the grid's own opener.
     ''' </summary>
     Public Overrides Sub EditacnyFormularSpust(ByVal EditMod As EditMod, ByVal NovyCopy As Boolean, Optional ByVal CisloKopie As Integer = 0)
+        If Me.EditForm IsNot GetType(EditDatoveProstredieN) Then
+            MyBase.EditacnyFormularSpust(EditMod, NovyCopy, CisloKopie)
+            Return
+        End If
         Dim lProstredie As tDatoveProstredie
-        If EditMod = EditMod.Oprava Then
-            lProstredie = TryCast(Me.Data.GetFocusedDataObject(GridView), tDatoveProstredie)
-            If lProstredie Is Nothing Then Return
-        Else
+        If EditMod = EditMod.Novy OrElse EditMod = EditMod.Kopia Then
             lProstredie = New tDatoveProstredie(Uow)
             EditMod = EditMod.Novy
+        Else
+            lProstredie = TryCast(Me.Data.GetFocusedDataObject(GridView), tDatoveProstredie)
+            If lProstredie Is Nothing Then Return
         End If
         Dim lKolekcia As New XPCollectionSun(Uow, GetType(tDatoveProstredie), False)
         lKolekcia.Add(lProstredie)
