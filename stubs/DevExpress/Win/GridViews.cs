@@ -391,7 +391,8 @@ namespace DevExpress.XtraGrid.Views.Base
         public GridColumnCollection Columns { get; }
         public GridColumnSortInfoCollection SortInfo { get; }
         public ColumnViewOptionsView OptionsView2 { get; } = new ColumnViewOptionsView();
-        public ColumnViewOptionsSelection OptionsSelection { get; } = new ColumnViewOptionsSelection();
+        public ColumnViewOptionsSelection OptionsSelection => optionsSelection ?? (optionsSelection = this is Grid.GridView ? new Grid.GridOptionsSelection() : new ColumnViewOptionsSelection());
+        ColumnViewOptionsSelection optionsSelection; // a grid view's selection options are its view's own (one object)
         public ColumnViewOptionsFind OptionsFind { get; } = new ColumnViewOptionsFind();
         public ColumnViewOptionsFilter OptionsFilter { get; } = new ColumnViewOptionsFilter();
         public ColumnViewOptionsPrint OptionsPrint { get; } = new ColumnViewOptionsPrint();
@@ -690,7 +691,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public void ClearFindFilter() => ApplyFindFilter("");
         public void ClearSorting() { foreach (var c in Columns) c.SortOrder = ColumnSortOrder.None; SortInfo.Clear(); OnSortChanged(); }
         public void ClearGrouping() { foreach (var c in Columns) c.GroupIndex = -1; }
-        public void ShowFilterEditor(GridColumn column) { }
+        public void ShowFilterEditor(GridColumn column) => UkazEditorFiltra(column);
         public void ShowFilterPopup(GridColumn column) { }
         public void ApplyColumnsFilter() => ColumnFilterChanged?.Invoke(this, EventArgs.Empty);
         public List<GridColumn> SortedColumns2 => Columns.Where(c => c.SortOrder != ColumnSortOrder.None).OrderBy(c => c.SortIndex).ToList();
