@@ -156,7 +156,7 @@ Public Class FiltreRozlozeniaTesty
             GridPanelTesty.NaKrajoch(p, {"Nitriansky", "Košický", "Trnavský"},
                 Sub(f, panel)
                     Dim v = panel.GridView
-                    v.FocusedColumn = v.Columns("Oid")
+                    v.FocusedColumn = v.Columns("Kraj")
                     v.FocusedRowHandle = 2
                     vybrany = CStr(v.GetRowCellValue(2, "Kraj"))
                     GridPanelTesty.Klik(panel, "BarButtonItemFilterHodnota")
@@ -195,7 +195,7 @@ Public Class FiltreRozlozeniaTesty
     End Function
 
     ''' <summary>Opens the style-condition editor from the grid's item and adds there a whole-row condition (key column
-    ''' equal to the row's key, orange); the key column is shown (a fresh environment's grid shows none).</summary>
+    ''' equal to the row's key, orange); the key column, hidden in the grid, is shown.</summary>
     Private Shared Sub PridajPodmienku(panel As uPanelGrid, kluc As String)
         panel.GridView.Columns("Oid").Visible = True
         Using KedSaOtvori(Of EditStyleCondition)(

@@ -2,15 +2,9 @@
 ''' opens in its picker (GridPanelTesty.NaKrajoch).</summary>
 Public Class GridExportTesty
 
-    ''' <summary>The user shows the name and code columns (column chooser) of the region grid.</summary>
-    Friend Shared Sub UkazStlpce(panel As uPanelGrid)
-        panel.GridView.Columns.AddVisible("Kraj", "Kraj")
-        panel.GridView.Columns.AddVisible("KrajKod", "Kód")
-    End Sub
-
     ''' <summary>Export to Excel (the grid's item, with the user's export right): with no Excel installed the
     ''' .xlsx goes to the user's report folder and opens in the program's own spreadsheet window, whose sheet
-    ''' and the file hold the grid's visible column captions and its rows.</summary>
+    ''' and the file hold the grid's visible column captions (the shipped default columns) and its rows.</summary>
     <Fact>
     Public Sub Grid_ExportDoExcelu()
         Using p As New ShellProstredie()
@@ -19,7 +13,6 @@ Public Class GridExportTesty
             Dim vOkne As Integer
             GridPanelTesty.NaKrajoch(p, {"Nitriansky", "Košický"},
                 Sub(f, panel)
-                    UkazStlpce(panel)
                     Using KedSaOtvori(Of FormExcel)(
                         Sub(x)
                             subor = x.SuborXls
@@ -33,7 +26,7 @@ Public Class GridExportTesty
             Try
                 Using wb As New ClosedXML.Excel.XLWorkbook(subor)
                     Dim riadky = wb.Worksheets.First().RowsUsed().Select(Function(r) r.Cells(1, 2).Select(Function(c) c.GetString()).ToArray()).ToArray()
-                    Assert.Equal({"Kraj", "Kód"}, riadky(0))
+                    Assert.Equal({"Kraj", "Kód kraja"}, riadky(0))
                     Assert.Equal({"Košický|KO", "Nitriansky|NI"}, riadky.Skip(1).Select(Function(r) String.Join("|", r)).OrderBy(Function(s) s).ToArray())
                 End Using
                 Assert.Equal(3, vOkne)
@@ -74,7 +67,6 @@ Public Class GridExportTesty
                              p.VytvorTabulky(GetType(tKraj), GetType(tZoznamStlpcov), GetType(tStlpec))
                              GridPanelTesty.NaKrajoch(p, {"Nitriansky", "Košický"},
                                 Sub(f, panel)
-                                    UkazStlpce(panel)
                                     Using KedSaOtvori(Of TlacUni)(
                                         Sub(t)
                                             Try

@@ -104,8 +104,8 @@ Public Class GridPanelTesty
         panel.BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = polozka).PerformClick()
     End Sub
 
-    ''' <summary>Filter by the focused cell's value keeps only the rows with that value (a fresh environment's grid
-    ''' holds the key column only); cancelling the filter brings all rows back.</summary>
+    ''' <summary>Filter by the focused cell's value keeps only the rows with that value; cancelling the filter
+    ''' brings all rows back.</summary>
     <Fact>
     Public Sub Grid_FilterPodlaHodnoty()
         Using p As New ShellProstredie()
@@ -113,7 +113,7 @@ Public Class GridPanelTesty
             NaKrajoch(p, {"Nitriansky", "Košický", "Trnavský"},
                 Sub(f, panel)
                     Dim v = panel.GridView
-                    v.FocusedColumn = v.Columns("Oid")
+                    v.FocusedColumn = v.Columns("Kraj")
                     v.FocusedRowHandle = 1
                     Dim vybrany = CStr(v.GetRowCellValue(1, "Kraj"))
                     Klik(panel, "BarButtonItemFilterHodnota")
