@@ -21,8 +21,17 @@ Public Class EditDetailParametre
     Public TypLayout As String
     ''' <summary>A second helper object handed to the edit form (the object the window was opened for).</summary>
     Public PomocnyPObject As Object
-    ''' <summary>The data source the edit form's lists are filled from, when the caller gives one.</summary>
-    Public DataSource As Object
+    ''' <summary>The data source the edit form's lists are filled from: the one the caller gives, else the list of the
+    ''' grid panel the form was opened from (e.g. the record's rights EditOpravnenia checks its new row against).</summary>
+    Public Property DataSource As Object
+        Get
+            Return If(_DataSource, PanelGrid?.DataSource)
+        End Get
+        Set(value As Object)
+            _DataSource = value
+        End Set
+    End Property
+    Private _DataSource As Object
     ''' <summary>The year the edited record belongs to.</summary>
     Public Rok As String
     Public FormParam As FormParam

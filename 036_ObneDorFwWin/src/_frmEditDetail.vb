@@ -299,6 +299,11 @@ Public Class _frmEditDetail
         If zrusit Then Return False
         If _editObject IsNot Nothing AndAlso Not ValidaciaEditObjektu(_editObject) Then Return False
         _editObject?.Save()
+        ' A new record of an edited object's child grid (ChildEdit) joins that object's collection; the owner's form stores it.
+        If _editMod = EditMod.Novy AndAlso EDP?.PanelGrid?.Rezim = ePanelRezim.ChildEdit AndAlso Not String.IsNullOrEmpty(EDP.DetailMember) Then
+            Dim kolekcia = TryCast(TryCast(EDP.ParentObject, XPObjectObneDor)?.GetMemberValue(EDP.DetailMember), IList)
+            If kolekcia IsNot Nothing AndAlso Not kolekcia.Contains(_editObject) Then kolekcia.Add(_editObject)
+        End If
         If EDP Is Nothing OrElse EDP.Commit Then _uow?.CommitChanges()
         RaiseEvent AfterSave()
         ' The grid the form was opened from hears of the stored record (its hooks) and shows it.
