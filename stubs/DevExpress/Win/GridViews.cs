@@ -612,7 +612,7 @@ namespace DevExpress.XtraGrid.Views.Base
             if (value != focusedRowHandle && BeforeLeaveRow != null && IsValidRowHandle(focusedRowHandle)) { var a = new RowAllowEventArgs(focusedRowHandle, true); BeforeLeaveRow(this, a); if (!a.Allow) return; }
             var prev = focusedRowHandle;
             focusedRowHandle = value;
-            if (!OptionsSelection.MultiSelect) { selected.Clear(); if (IsValidRowHandle(value)) selected.Add(value); }
+            if (!OptionsSelection.MultiSelect || OptionsSelection.MultiSelectMode != Grid.GridMultiSelectMode.CheckBoxRowSelect) { selected.Clear(); if (IsValidRowHandle(value)) selected.Add(value); } // row-select mode: the focused row becomes the selection
             OnFocusedRowShown();
             if (prev != value)
             {
