@@ -122,6 +122,7 @@ Partial Public NotInheritable Class ShellProstredie
         For i = 0 To view.RowCount - 1
             If test(view.GetRow(i)) Then
                 view.FocusedRowHandle = i
+                view.SelectRow(i) ' as a click on the row: selected also when it was focused already
                 ' The child panels follow the row once the panel's refresh timer has ticked.
                 Dim koniec = Date.Now.AddMilliseconds(700)
                 While Date.Now < koniec
