@@ -242,7 +242,7 @@ Public Class TypTabulkyAttribute
     TCiselnikVzdyVsade = AnoJe
     ZaznamFunkcie = NieJe
     End Enum
-    Public Sub New(lJeCiselnik As Ciselnik)
+    Public Sub New(Optional lJeCiselnik As Ciselnik = Ciselnik.AnoJe)
         JetoCiselnik = lJeCiselnik
     End Sub
 End Class
@@ -300,7 +300,7 @@ Public Class VXOznacAttribute
     ORO = X
     Automaticky = X
     End Enum
-    Public Sub New(VXkovyTabulka As TypOznacovaniaVX)
+    Public Sub New(Optional VXkovyTabulka As TypOznacovaniaVX = TypOznacovaniaVX.X)
         VXkovy = VXkovyTabulka
     End Sub
 End Class

@@ -63,6 +63,21 @@ Public Class DescriptionEN
     
   End Property
 
+  ''' <summary>
+  ''' With no argument the caption is given as the named argument text:=.
+  ''' </summary>
+  Public Sub New()
+  End Sub
+
+  Public Property text As String
+    Get
+      Return _description
+    End Get
+    Set(value As String)
+      _description = value
+    End Set
+  End Property
+
   public sub New(lDescription As String)
     _description = lDescription
            

@@ -12,6 +12,27 @@ Public Class HromadnaZmenaPovolenaAttribute
     Public Typ As Type
     Public Criteria As String
 
+    ''' <summary>
+    ''' The key column named as FmColName:= or aKeyName:= (e.g. "Oid"): the value field, as lValuePole.
+    ''' </summary>
+    Public Property FmColName As String
+        Get
+            Return ValuePole
+        End Get
+        Set(value As String)
+            ValuePole = value
+        End Set
+    End Property
+
+    Public Property aKeyName As String
+        Get
+            Return ValuePole
+        End Get
+        Set(value As String)
+            ValuePole = value
+        End Set
+    End Property
+
     Sub New(Optional lPolia As String = "", Optional lGridLookup As Boolean = False, Optional lCriteria As String = Nothing, Optional lTyp As Type = Nothing,
             Optional lCheckedComboBox As Boolean = False, Optional lValuePole As String = "Oid")
         ' Polia is always set. An empty lPolia still yields a one-element array holding an empty

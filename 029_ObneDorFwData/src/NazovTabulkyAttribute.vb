@@ -9,8 +9,16 @@ Public Class NazovTabulkyAttribute
     Public Mnozne As String
     Public JednotneOriginal As String
     Public MnozneOriginal As String
+    ''' <summary>
+    ''' Set as a named argument by tables that take part in designing switchboards.
+    ''' </summary>
+    Public DefinovatVazbuProNavrhDlacidiek As Boolean
 
-    Public Sub New(NazovJednotne As String, NazovMnozne As String)
+    ''' <summary>
+    ''' With one name given, the plural is the same text.
+    ''' </summary>
+    Public Sub New(NazovJednotne As String, Optional NazovMnozne As String = Nothing)
+        If NazovMnozne Is Nothing Then NazovMnozne = NazovJednotne
         ' Spaces become underscores, then '-', ':', '+' and ',' are dropped before translation.
         ' For example, "Výdaj - sklad" becomes "Výdaj__sklad".
         Dim tJednotne As String = NazovJednotne.Replace(" ", "_")

@@ -16,7 +16,7 @@ namespace System.ComponentModel
         public string ResourceName => resourceName;
         public DXDisplayNameAttribute(Type resourceFinder, string resourceName) : this(resourceFinder, null, resourceName, resourceName) { }
         public DXDisplayNameAttribute(Type resourceFinder, string resourceFile, string resourceName) : this(resourceFinder, resourceFile, resourceName, resourceName) { }
-        public DXDisplayNameAttribute(Type resourceFinder, string resourceFile, string resourceName, string defaultDisplayName) : base(defaultDisplayName)
+        public DXDisplayNameAttribute(Type resourceFinder, string resourceFile, string resourceName = null, string defaultDisplayName = null) : base(defaultDisplayName)
         { this.resourceFinder = resourceFinder; this.resourceFile = resourceFile; this.resourceName = resourceName; defaultName = defaultDisplayName; }
         public override string DisplayName
         {
@@ -24,7 +24,7 @@ namespace System.ComponentModel
             {
                 try
                 {
-                    if (UseResourceManager && resourceFinder != null && resourceFile != null)
+                    if (UseResourceManager && resourceFinder != null && resourceFile != null && resourceName != null)
                     {
                         var asm = resourceFinder.Assembly;
                         foreach (var n in asm.GetManifestResourceNames())
