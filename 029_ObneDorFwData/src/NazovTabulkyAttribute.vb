@@ -9,10 +9,6 @@ Public Class NazovTabulkyAttribute
     Public Mnozne As String
     Public JednotneOriginal As String
     Public MnozneOriginal As String
-    ''' <summary>
-    ''' Set as a named argument by tables that take part in designing switchboards.
-    ''' </summary>
-    Public DefinovatVazbuProNavrhDlacidiek As Boolean
 
     ''' <summary>
     ''' With one name given, the plural is the same text.

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Written from its callers: KeyPropertyForImport under its name with the Attribute suffix. It is a
-''' KeyPropertyForImport, so the import finds its key members the same way.
+''' Written from its callers (041 tPredkontaciaJU, tPrevadzka write the attribute with its Attribute suffix):
+''' the same key-properties attribute as KeyPropertyForImport, found wherever KeyPropertyForImport is looked up.
 ''' </summary>
 <AttributeUsage(AttributeTargets.Class)>
 Public Class KeyPropertyForImportAttribute
