@@ -27,6 +27,68 @@ Public Enum EnumDefDir
     ReportTemplate = Predvoleny
     ' The user's own place (the second choice of the default-folder dialog).
     Ide_predplatneho = Usr
+    ' Names other files use: the user's own place (local, user, AppData) or the shared one (the rest).
+    eddSuDefDataTyp = Predvoleny
+    DefData = Predvoleny
+    DefaultData = Predvoleny
+    Sablony = Predvoleny
+    Data = Predvoleny
+    Vytvorit = Predvoleny
+    TempDir = Predvoleny
+    Aplikacia = Predvoleny
+    DefaultDir = Predvoleny
+    Vzor = Predvoleny
+    Temp = Predvoleny
+    Sablon = Predvoleny
+    Cesta = Predvoleny
+    Substituujuci = Predvoleny
+    RTF = Predvoleny
+    Customization = Predvoleny
+    angAdrPraRef = Predvoleny
+    prvky = Predvoleny
+    CommonData = Predvoleny
+    Relativny = Predvoleny
+    aplikacie = Predvoleny
+    Vytvor = Predvoleny
+    Export = Predvoleny
+    Password = Predvoleny
+    Original = Predvoleny
+    eConfig = Predvoleny
+    exe = Predvoleny
+    AplikacnaData = Predvoleny
+    tento_uzivatel = Usr
+    DefSubDir = Predvoleny
+    Templates = Predvoleny
+    eTempEmail = Predvoleny
+    TempReport = Predvoleny
+    UserSup = Usr
+    Pracovna = Usr
+    TempDirectory = Predvoleny
+    kVystupnyDir = Predvoleny
+    ScanSource = Predvoleny
+    AllUsers = Usr
+    ZiadostMzdovePrispevky = Predvoleny
+    App = Predvoleny
+    Spolocny = Predvoleny
+    eOut = Predvoleny
+    Todensand = Predvoleny
+    Docasny = Predvoleny
+    eRepDir = Predvoleny
+    [Custom] = Predvoleny
+    TempRoot = Predvoleny
+    eRaport = Predvoleny
+    xTemp = Predvoleny
+    Dokumenty = Predvoleny
+    Lokalny = Usr
+    AktualnaDir = Predvoleny
+    SiteDir = Predvoleny
+    AppDataAppDir = Usr
+    KrajinyMeny = Predvoleny
+    StareData = Predvoleny
+    caSpecDir = Predvoleny
+    BI = Predvoleny
+    ToFox = Predvoleny
+    Spolocne = Predvoleny
 End Enum
 
 ''' <summary>
@@ -62,6 +124,75 @@ Partial Public Class Cesty
         ' The dashboards' layouts folder, and the one of layouts a user makes for himself.
         ReportyRozlozenia
         VzdanyUzivatel
+        ' Further folders other files name; DefaultDir makes the folder from the name, so each has a value of its own.
+        tdUser
+        Tlac
+        defFunkcneListyPamTlacenie
+        FormNewEc_DefaultDir
+        Dokumenty
+        Exporty
+        TlacSablonyDir
+        DEFAULT_EXPORT
+        NapovedaDir
+        SablonyDoklady
+        _SablonyRtf
+        ZBvstup
+        DOD_tExport
+        ReportFiles
+        XML_Consolidator_HB_2024
+        Vyroba_TLA
+        Excel_KT
+        OBDALIOPdf
+        eImport
+        Def
+        Import
+        tmpFDF
+        AGC_IMPORT_EXPORT
+        Dotazniky
+        System
+        SuborTlace
+        TempAppSun
+        kAdrVykazy
+        NastaveniaU
+        Express
+        Ulozenie_Priloh_SOLLATRA
+        Priloha_XML
+        TempDir
+        Objekt
+        Uzivatel
+        SablonaCSV
+        FormsXMLExport
+        FormsXSD
+        pdfs_sablony
+        xmlsablony
+        TempReporty
+        eRegSAPI
+        AplikacnaData
+        Edit
+        tmp
+        Excel
+        sprievodky
+        DefaultEcosunTlac
+        TempDirKam
+        PolozkyTDG_vstupne_zostavy
+        NmvsTlacovePacky
+        Docasny_adresar
+        DefaultTempDir
+        TlacPDF
+        TlacVystup
+        TlacDocasna
+        DefTlaceRep
+        ExternyDir
+        eReportDir
+        Doklady
+        dirTemp
+        DefaultTmp
+        Kalendarium
+        InstalacnyAdr
+        Danove_Krytie
+        MySQL
+        PoznamkaChk
+        SablonyWFS
     End Enum
 
     Private Shared _exe As String

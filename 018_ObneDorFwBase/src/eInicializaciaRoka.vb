@@ -7,4 +7,26 @@ Public Enum eInicializaciaRoka
     Povolená
     ' Name part 029 (ObneDor.Fw.Data) uses: no initialization of the year.
     Ziadna = 3
+    ' Names other files use: not set, refused, required (initialise now), allowed (initialised, update); the rest are states of their own.
+    Naozaj = Vyžadovaná
+    Inicializacia = Vyžadovaná
+    Neinicializovane = Zakázaná
+    Aktualizacia = Povolená
+    Prechod = 10
+    Rocna = 11
+    Inicializovane = Povolená
+    Aktualny = Povolená
+    InicializaciaPrvehoRoka = Vyžadovaná
+    Inicializovat = Vyžadovaná
+    Aktualizovat = Povolená
+    PrechodNaMapy = 12
+    InicializovanyRok = Povolená
+    PoziciaUctuJeUzatvorena = 13
+    NeInicializovat = Zakázaná
+    Nezacata = Zakázaná
+    Nic = Ziadna
+    [Stop] = Zakázaná
+    Nepovolene = Zakázaná
+    Nedefinovane = Ziadna
+    ZostatkyNaSklade = 14
 End Enum

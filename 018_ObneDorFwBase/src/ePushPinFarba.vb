@@ -12,4 +12,12 @@ Public Enum ePushPinFarba
     Normalna = [Default]
     Bezna = [Default]
     Oranzova = 6
+    ' Names other files use for the colours above, and pins of their own.
+    cOranzovaSnimka = Oranzova
+    cZelenaSnimka = Zelena
+    Pass = 100
+    Aktualny = 101
+    Vybrany = 102
+    Domov = 103
+    Purple = Fialova
 End Enum

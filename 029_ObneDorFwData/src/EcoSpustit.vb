@@ -19,4 +19,17 @@ Public Enum EcoSpustit
     bezdialogusub = 0
     KonverziaCiselnikov = 4
     Nespustit = -1
+    ' Names other files use: not run, the conversion, everything (forced, new database); the rest are runs of their own.
+    Force = Vsetko
+    Nemoze = Nespustit
+    NaPoslednejVerzii = Konverzia
+    nic = Nespustit
+    Aktualizuj = Konverzia
+    Zaznamenat = 100
+    Konvertuj = Konverzia
+    BezTestovOrTransakci = 101
+    IgnorovatPrepinacTestyKontroly = 102
+    AutomatickaPoZmene = Konverzia
+    EditWinUI = 103
+    NovaDatabaza = Vsetko
 End Enum

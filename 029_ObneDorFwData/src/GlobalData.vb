@@ -19,6 +19,11 @@ Public Class GlobalData
     Public Enum CollectionSecurity
         Off
         [On]
+        ' Names other files use: off (none), or on (own records, a fixed filter).
+        None = [Off]
+        Own = [On]
+        Nic = [Off]
+        FixFilter = [On]
     End Enum
 
     ''' <summary>

@@ -297,6 +297,15 @@ Public Enum eTypOdkazu
     ''' </summary>
     ICO32x32 = 100
     Sprava16x16 = 101
+    ' Names other files use for the notices above, and notices of their own.
+    UloheINula = Uloha
+    UlohyDokonceneINula = UlohaDoko
+    SpravaINula = Sprava
+    CallINula = ZmeskanyHovor
+    VsetkyNeprecitaneMinimalizovat = All
+    VsetkyNeprecitane = All
+    Upozornenie = 200
+    Parovanie = 201
 End Enum
 
 Public Enum eTypSlova
@@ -311,4 +320,14 @@ Public Enum eTypSlova
     Zakladny = Jednotné
     ' Names other files of the program use for these members.
     tabtext = Jednotné
+    ' Names other files use: plural, by the class, genitive (a form of its own), else the singular.
+    Nominativ = Jednotné
+    Velke_jednotne = Jednotné
+    Normalne = Jednotné
+    eJednotka = Jednotné
+    Typove = PodlaTriedy
+    Genitiv = 10
+    Sin = Jednotné
+    Mn = Množné
+    Jd = Jednotné
 End Enum

@@ -8,4 +8,9 @@ Public Enum eDruhPravidla
     Commit = 3
     ' The name part 036 uses for the rules of required values (validation).
     Povinnost = 1
+    ' Names other files use for the kinds above, and kinds of their own.
+    NaServereBezeDB = 100
+    PoUlozeni = Commit
+    KontrolaDelete = Delete
+    Chyba = Validačné
 End Enum

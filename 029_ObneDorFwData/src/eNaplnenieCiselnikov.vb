@@ -18,4 +18,8 @@ Public Enum eNaplnenieCiselnikov
     Vsetko = 3
     AlebaNove = 1
     ReverznaRocna = 2
+    ' Names other files use for the fillings above.
+    eVsetky = Vsetko
+    nedefinovane = Klasicke
+    Nie = Nenaplnit
 End Enum

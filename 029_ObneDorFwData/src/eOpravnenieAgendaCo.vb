@@ -11,4 +11,20 @@ Public Enum eOpravnenieAgendaCo
     ' Names without diacritics that some callers use.
     zapis = Zápis
     zmazanie = Výmaz
+    ' Names other files use: reading (show, name, record), writing (change), deleting; the rest are rights of their own.
+    Citanie = Čítanie
+    Zobrazit = Čítanie
+    CyrezaAgenda = Čítanie
+    Citat = Čítanie
+    Nazov = Čítanie
+    Agenda = Čítanie
+    Zaznam = Čítanie
+    Moze = Zápis
+    Nemoze = 10
+    Zmazat = Výmaz
+    Zmena = Zápis
+    Odstranenie = Výmaz
+    Vsetko = 11
+    POVOL = Zápis
+    Vymaz_zaznamu = Výmaz
 End Enum

@@ -7,4 +7,10 @@ Public Enum ePropertySaPouziva
     ''' </summary>
     Obrirex = 100
     Alderio = 101
+    ' Names other files use for the members above.
+    NeurcenePouzivanie = Neurcene
+    NEPouziva = Nie
+    JePovinna = Ano
+    ObrirexOnly = Obrirex
+    AlderioOnly = Alderio
 End Enum

@@ -5,4 +5,7 @@ Public Enum eRezimAuditLogu
     Synchronny = 0
     Asynchronny = 1
     Davkovy = 2
+    ' Names other files use: batch mode, and not writing the log (a value of its own).
+    NeZapisat = 100
+    Davkovy_Rezim = Davkovy
 End Enum

@@ -11,4 +11,7 @@ Public Enum eSledovatAkoZakazku
     <System.ComponentModel.Description("Nenastavovať")>
     <DescriptionEN("Do not set")>
     Nenastavovať = 2
+    ' Names other files use for the members above.
+    LenZakazky = Zákazkách
+    Vsetky = Všetkých_prípadoch
 End Enum

@@ -40,4 +40,10 @@ Public Enum eTypUzivatel
     NastavteUzivatelskeSkupinyPrePristupKSkupinamWebuClientZone = 62
     NastavteUzivatelskeSkupinyPrePristupKSkupinamWebuAgendaIS = 63
     NastavteUzivatelskeSkupinyPrePristupKSkupinamWebuServiceClient = 64
+    ' Names other files use for the members above, and user kinds of their own.
+    SystemovaAdministracia = AdminSystem
+    VTZ = 1000
+    Manager = 1001
+    AdministratorSkupina = AdminSkupina
+    Systemovy = AdminSystem
 End Enum

@@ -41,4 +41,30 @@ Public Enum eUdalostZaznamu
     <System.ComponentModel.Description("Funkcia")>
     <DescriptionEN("Function")>
     Funkcia = 999
+    ' Names other files use: e-mail sent, export, import, print, SMS; the rest are events of their own.
+    ODOSLANY_EMAIL = Email
+    ExportObrarel = Export
+    Sprava = 1000
+    eshop_chyby_pri_importe = Import
+    eshop_chyby_pri_exporte = Export
+    UdZáznamSme = 1001
+    Mail = Email
+    Dokument = 1002
+    odoslanyEmail = Email
+    Odoslanie_Email = Email
+    Email_Odoslaný = Email
+    ExportMrp = Export
+    Exportovany = Export
+    ProstyZaznam = 1003
+    Odoslanie = 1004
+    Vyrob = 1005
+    OdoslanieMailu = Email
+    Bola_vytvorena = 1006
+    Bola_odoslana_na_dodavatela = 1007
+    Info = 1008
+    _Email = Email
+    UlozenieDoObjemnehoFormatu = 1009
+    TypDokladuOPF = 1010
+    Uprava = 1011
+    Odoslanie_mailu = Email
 End Enum

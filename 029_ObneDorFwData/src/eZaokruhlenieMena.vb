@@ -54,4 +54,6 @@ Public Enum eZaokruhlenieMena
     <DescriptionEN("0.000001 - 6 decimal places")>
     <OrderByValue(11)>
     ŠesťDesatinnýchMiest = 106
+    ' Not set: as the parameter says.
+    Nenastavene = PodľaParametra
 End Enum

@@ -42,6 +42,15 @@ Public Enum enumFunkcieOkna
     ImportSomi = 10
     ImportBWSoft = 30
     ImportSTEP = 40
+    ' Names other files use for the imports above; no function (Nic, Default) has a value of its own.
+    ImportStepMzdy = ImportSTEP
+    Nic = 100
+    ImportSoMi1 = ImportSomi
+    ImportDbfStepSoftware = ImportSTEP
+    [Default] = 101
+    decImportDataziJRS = ImportJRS
+    decImportDataziSomi = ImportSomi
+    decImportDataziBWSoft = ImportBWSoft
 End Enum
 
 Public Enum enumTypSpravyStlpcov
@@ -239,6 +248,121 @@ Public Enum ePanelRezim
     ChildPanel 'Pre zobrazenie Childov
     ChildEdit
     VyberMulti
+    ' Names other files use: choosing one or many records, a child panel, or the panel's own work (view, edit, new, detail, ...) as Parent.
+    Edit = Parent
+    Novy = Parent
+    [ReadOnly] = Parent
+    Clasicky = Parent
+    PRDetail = Parent
+    FormStatic = Parent
+    Prehliadanie = Parent
+    GridFiltr = Parent
+    View = Parent
+    PrezentacnyRezim = Parent
+    [Select] = Vyber
+    QueryEdit = Parent
+    QueryNew = Parent
+    VyberList = Vyber
+    FreeRows = Parent
+    VyberSCiselnikaSRadou = Vyber
+    SearchGrid = Vyber
+    MultiVyber = VyberMulti
+    VyberViac = VyberMulti
+    SingleStrana = Parent
+    pr_pohlad = Parent
+    Klasicky = Parent
+    DizajnovyRezim = Parent
+    Prechadzanie = Parent
+    FormChild = ChildPanel
+    VyberSpisu = Vyber
+    PridavanieRekordu = Parent
+    POR = Parent
+    PorZam = Parent
+    Editovanie = Parent
+    Copy = Parent
+    SelectByOid = Vyber
+    VyberObject = Vyber
+    Uprava = Parent
+    masterRezim = Parent
+    RezimMultiVyber = VyberMulti
+    NAHLAD = Parent
+    PREHLAD = Parent
+    Menu = Parent
+    VyberViacerych = VyberMulti
+    VyberAPripadne = Vyber
+    VyberDat = Vyber
+    VyberOsnova = Vyber
+    OdoberatelskyVyberZoznamu = Vyber
+    VyberZoznamu = Vyber
+    ZoznamKDatumu = Parent
+    EvidenciaKDatumu = Parent
+    Zobrazenie = Parent
+    ReadOnlyEdit = Parent
+    Modifikacia_kolekcia = Parent
+    ServisnyRezim = Parent
+    SubPriloha = Parent
+    Rez_Krok_12mesiacov = Parent
+    VyberStlpcov = Vyber
+    Priloha = Parent
+    NacitanieOznacenych = Parent
+    FormaAkoGrid = Parent
+    Child = ChildPanel
+    JeListDetailList = Parent
+    NULOVA_UROVEN = Nedefinovany
+    UPR_multi_vyber = VyberMulti
+    UPR_vyber = Vyber
+    PorovnanieSpisov = Parent
+    PlnyRezim = Parent
+    DetailSpisu = Parent
+    DuplikovanieRekordu = Parent
+    EditovanieRekordu = Parent
+    Standard = Parent
+    Vyhladavanie = Parent
+    JedenZaznam = Parent
+    Insert = Parent
+    Prirucka = Parent
+    SlovenskoPoloha = Parent
+    CisloDokladuX = Parent
+    Detail = Parent
+    Prezeranie = Parent
+    Tree = Parent
+    NONE = Nedefinovany
+    SelectCopy = Vyber
+    Opravovaci = Parent
+    Upravy = Parent
+    BezVolbyFiltra = Parent
+    Protokol = Parent
+    SelectByOidMulti = VyberMulti
+    PrvyObjekt = Parent
+    DlzkovyKlic = Parent
+    DlzkovyVyber = Vyber
+    PS_VYBER = Vyber
+    Multi = VyberMulti
+    RychlaZaskladnovacka = Parent
+    Grid = Parent
+    Rezim_Prehliadanie = Parent
+    Nove = Parent
+    SearchForm = Vyber
+    Smazat = Parent
+    Preview = Parent
+    Hromadne_zmeny = Parent
+    Vymaz = Parent
+    Navrh = Parent
+    Formular = Parent
+    Utilita = Parent
+    SelectForm = Vyber
+    ePrNovy = Parent
+    ePrEdit = Parent
+    EnumvPrehlad = Parent
+    MultyVyber = Vyber
+    VyberDokladov = Vyber
+    ZmenaPrehlad = Parent
+    ZmenaKalkulacia = Parent
+    eDataParent = Parent
+    StromovaStruktura = Parent
+    eNovy = Parent
+    eEditovat = Parent
+    PrazdnaEdit = Parent
 End Enum
 
 Public Enum eVzdialenaPomoc
