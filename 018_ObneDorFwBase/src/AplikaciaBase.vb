@@ -13,6 +13,10 @@ Public Class SpolocneAppBase
     Public cestaDP As String = ""
     ''' <summary>Name and identification of the own organisation, written into error reports.</summary>
     Public Property VlastnaOrganizaciaInfo As String = String.Empty
+    ''' <summary>Oid of the own organisation (set when the global settings load it; compared with organisations' Oid).</summary>
+    Public Property OidVlastnaOrganizacia As Guid
+    ''' <summary>What the main window shows in its title: the own organisation's name and the demo mode.</summary>
+    Public oInfoHlavnehoOkna As New InfoHlavnehoOkna
 End Class
 
 ''' <summary>

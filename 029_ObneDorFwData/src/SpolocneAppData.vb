@@ -271,6 +271,48 @@ Public Class SpolocneAppData
     ''' <remarks></remarks>
     Public Telvinor As Boolean
 
+    ' Further installations other files test for: True when connected to that customer's database
+    ' (set like the flags above; False elsewhere).
+    Public Xerox As Boolean
+    Public AsTrading As Boolean
+    Public Feva As Boolean
+    Public RapidPS As Boolean
+    Public TelneFen As Boolean
+    Public SelriNix As Boolean
+    Public Fibra As Boolean
+    Public ElveNix As Boolean
+    Public Neografia As Boolean
+    Public Jalrivo As Boolean
+    Public Abse As Boolean
+    Public Tglobal As Boolean
+    Public Sylania As Boolean
+    Public DALBEZO As Boolean
+    Public Marie As Boolean
+    Public Torvenex As Boolean
+    Public Livonec As Boolean
+    Public Elba As Boolean
+    Public Samtek As Boolean
+    Public Turer As Boolean
+    Public Pecyn As Boolean
+    Public OUSA As Boolean
+    Public Spoma As Boolean
+    Public Slosmat As Boolean
+    Public DPMK As Boolean
+    Public Pilex As Boolean
+    Public Doxx As Boolean
+    Public Monso As Boolean
+    Public Aloss As Boolean
+    Public BRATAVIK As Boolean
+    Public LcPartners As Boolean
+    Public Kozovy As Boolean
+    Public Reex As Boolean
+    Public Toth As Boolean
+    Public Agria As Boolean
+    Public LantaRo As Boolean
+    Public Esox As Boolean
+    Public Ridar As Boolean
+    Public OverNZ As Boolean
+
     ''' <summary>
     ''' True ak sa pripojujem na databázu EvvevioSaldo.
     ''' </summary>
