@@ -279,11 +279,9 @@ Public Class SpolocneAppData
     Public RapidPS As Boolean
     Public TelneFen As Boolean
     Public SelriNix As Boolean
-    Public Fibra As Boolean
     Public ElveNix As Boolean
     Public Neografia As Boolean
     Public Jalrivo As Boolean
-    Public Abse As Boolean
     Public Tglobal As Boolean
     Public Sylania As Boolean
     Public DALBEZO As Boolean
@@ -309,7 +307,6 @@ Public Class SpolocneAppData
     Public Toth As Boolean
     Public Agria As Boolean
     Public LantaRo As Boolean
-    Public Esox As Boolean
     Public Ridar As Boolean
     Public OverNZ As Boolean
 

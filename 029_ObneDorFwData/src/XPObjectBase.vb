@@ -77,15 +77,5 @@ Public MustInherit Class XPObjectBase
                 Return New OperandProperty(GetNestedName("Oid"))
             End Get
         End Property
-
-        ''' <summary>
-        ''' The key's field path as text, for criteria written as text ("Owner.Oid" under a reference,
-        ''' else "Oid").
-        ''' </summary>
-        Public ReadOnly Property OidFieldName As String
-            Get
-                Return GetNestedName("Oid")
-            End Get
-        End Property
     End Class
 End Class

@@ -193,12 +193,12 @@ namespace DevExpress.Xpo.Metadata
                 if (m.ReferenceType.IsAbstract && !m.ReferenceType.HasDescendants) throw new InvalidOperationException("Reference " + FullName + "." + m.Name + " points at abstract " + m.ReferenceType.FullName + " with no persistent descendant");
         }
         public void AddMember(XPMemberInfo member) { if (!OwnMembers.Contains(member)) OwnMembers.Add(member); }
-        public virtual XPMemberInfo CreateMember(string propertyName, Type propertyType, params Attribute[] attributes)
+        public virtual XPCustomMemberInfo CreateMember(string propertyName, Type propertyType, params Attribute[] attributes)
         {
-            var m = new CustomMemberInfo(this, propertyName, propertyType, attributes);
+            var m = new XPCustomMemberInfo(this, propertyName, propertyType, attributes);
             OwnMembers.Add(m); return m;
         }
-        public XPMemberInfo CreateAliasedMember(string propertyName, Type propertyType, string aliasExpression, params Attribute[] attributes)
+        public XPCustomMemberInfo CreateAliasedMember(string propertyName, Type propertyType, string aliasExpression, params Attribute[] attributes)
             => CreateMember(propertyName, propertyType, attributes.Concat(new Attribute[] { new PersistentAliasAttribute(aliasExpression) }).ToArray());
     }
 
@@ -419,10 +419,10 @@ namespace DevExpress.Xpo.Metadata.Helpers
 namespace DevExpress.Xpo.Metadata
 {
     /// <summary>A member added at run time (CreateMember): its value lives in the object's value store.</summary>
-    internal sealed partial class CustomMemberInfo : XPMemberInfo
+    public partial class XPCustomMemberInfo : XPMemberInfo
     {
         readonly string name; readonly Type type;
-        public CustomMemberInfo(XPClassInfo owner, string name, Type type, Attribute[] attrs) : base(owner)
+        public XPCustomMemberInfo(XPClassInfo owner, string name, Type type, Attribute[] attrs) : base(owner)
         {
             this.name = name; this.type = type; attributes.AddRange(attrs ?? new Attribute[0]);
             IsPersistent = !HasAttribute(typeof(NonPersistentAttribute)) && !IsAliased && IsStorable(type, owner.Dictionary);

@@ -174,13 +174,12 @@ namespace DevExpress.Xpo
 
         static FieldsClass fields;
         public static FieldsClass Fields => fields ?? (fields = new FieldsClass());
-        /// <summary>Typed property paths for criteria (Fields.X). As in XPO it is itself the operand of the path
-        /// it stands for (a reference's fields: Fields.Organizacia.PropertyName is "Organizacia").</summary>
-        public partial class FieldsClass : OperandProperty
+        /// <summary>Typed property paths for criteria (Fields.X).</summary>
+        public partial class FieldsClass
         {
-            string prefix => string.IsNullOrEmpty(PropertyName) ? "" : PropertyName + ".";
-            public FieldsClass() { }
-            public FieldsClass(string propertyName) : base(propertyName) { }
+            readonly string prefix;
+            public FieldsClass() { prefix = ""; }
+            public FieldsClass(string propertyName) { prefix = string.IsNullOrEmpty(propertyName) ? "" : propertyName + "."; }
             protected string GetNestedName(string propertyName) => prefix + propertyName;
             public OperandProperty GCRecord => new OperandProperty(GetNestedName("GCRecord"));
             public OperandProperty OptimisticLockField => new OperandProperty(GetNestedName("OptimisticLockField"));
