@@ -23,6 +23,10 @@ Partial Public NotInheritable Class SmsBulkGate
 
         ''' <summary> Výsledok sa nepodarilo jednoznačne zistiť (napr. časový limit alebo chyba spojenia). </summary>
         Neznamy = 3
+        ' Further names other files use; each has a value of its own (none of the cases above).
+        PrijateNaSpracovanie = 1000
+        Zamietnute = 1001
+        NejasnyVysledok = 1002
     End Enum
 
     ''' <summary> Výsledok komunikácie s BulkGate konzumentovi služby. </summary>

@@ -150,6 +150,8 @@ Partial Public Module Subory
         [ReadOnly] = 1
         Neexistuje = 2
         nefunguje = 2
+        ' Further names other files use; each has a value of its own (none of the cases above).
+        IsReadOnly = JeReadOnly
     End Enum
 
     ''' <summary> Súbor neexistuje, je len na čítanie, alebo sa doň dá zapisovať. </summary>

@@ -11,4 +11,6 @@ Public Enum TypHovoru
     <Description("Prichádzajúci")> Prichadzajuci = 1
     <Description("Odchádzajúci")> Odchadzajuci = 2
     <Description("Interný")> Interny = 3
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    GetDescription = 1000
 End Enum

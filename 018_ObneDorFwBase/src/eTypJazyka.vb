@@ -27,4 +27,6 @@ Public Enum eTypJazyka
     Primarny = SK
     Sekundarny = EN
     Predvolena = SK
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    Slovenský = SK
 End Enum

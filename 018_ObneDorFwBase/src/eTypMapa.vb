@@ -10,4 +10,12 @@ Public Enum eTypMapa
     SatelitKombinovane = Kombinovana
     Satelitne = Satelitna
     Kombinovane = Kombinovana
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    Bing = Normal
+    Road = Normal
+    BingMap = Normal
+    Vsetko = Kombinovana
+    MapaTak = 1000
+    VsetkyTriedy = Kombinovana
+    StandardZakladna = Normal
 End Enum

@@ -6,4 +6,11 @@ Public Enum eTypVypocetOptimalizacia
     Dlzka = 1
     NajRichlejsia = Rychlost
     NajKratsia = Dlzka
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    Vzdialenost = Najkratsia
+    RychloVhpd = Najrichlejsia
+    Tranzitny = 1000
+    Preddef = 1001
+    Denna = 1002
+    Kratka = Najkratsia
 End Enum

@@ -1795,6 +1795,8 @@ Public Class DataSpolFun
         typyKtorePouzivamJa = 0
         typyKtorePouzivamJaAKtorePouzivajuMna = 1
         typyKtorePouzivamJaVrataneNepriamychVaziebAkoChildKolekcie = 2
+        ' Further names other files use; each has a value of its own (none of the cases above).
+        TypyNaMazanie = 1000
     End Enum
 
 

@@ -15,4 +15,7 @@ Public Enum eIsAdmin
     No = 1
     ' The operator (manager) level.
     [operator] = 50
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    Mozete = 1000
+    SpravcaSystemu = 1001
 End Enum

@@ -21,4 +21,19 @@ Public Enum ePruhNadpis
     FarbyAplikacie = ZobrazovaťFarbyPoModuloch
     ' The name part 036 uses for the plain (one-colour) title bar.
     Standardny = 1
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    Zobraz = Standardny
+    Zobrazit = Standardny
+    ZiadnyPruh = Nezobrazovat
+    PrvyRiadok = 1000
+    Zariadenie = 1001
+    MaNadpis = Standardny
+    Subform = 1002
+    ZobrazitNadpis = Standardny
+    Sekcia = 1003
+    Vzdy = Standardny
+    NastavenoVoVlastnostiRea = 1004
+    NadpisBarItem = 1005
+    VnutorneOkno = 1006
+    SeparovanyCiara = 1007
 End Enum

@@ -24,4 +24,6 @@ Public Enum eSposobOdoslania
 
     <System.ComponentModel.Description("Nový Outlook")>
     NovyOutlook = 7 'validne
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    OutlookPriamo = 1000
 End Enum

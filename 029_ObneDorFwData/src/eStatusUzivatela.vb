@@ -8,4 +8,9 @@ Public Enum eStatusUzivatela
     Externý = 2
     ' The maker's own administrator account, as part 036 names it.
     Admin = 3
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    Externy = Externý
+    Pravnik = 1000
+    Pracovat = 1001
+    Majster = 1002
 End Enum

@@ -5,4 +5,6 @@
 Public Enum eUloziskoTyp
     DB = 0
     Adresar = 1
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    PrilohyAdresar = 1000
 End Enum

@@ -27,4 +27,6 @@ Public Enum eXPOProviders
     FirebirdServer = 9
     VfpOleDb = 11
     Odbc = 12
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    Ms_SQL = MSSQL
 End Enum

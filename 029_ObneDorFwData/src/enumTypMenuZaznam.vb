@@ -14,4 +14,9 @@ Public Enum enumTypMenuZaznam
     Dashboard = BI_Dash
     Report = BI_Report
     excel = BI_Excel
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    ExcelPivot = 1000
+    NativePivot = 1001
+    Pivot = 1002
+    SimpleReport = 1003
 End Enum

@@ -3,6 +3,16 @@ Public Class DialogStyriMoznosti
         Otvorit = 0
         eDane = 1
         FinSprava = 2
+        ' Names other files use for the first, second and third choice; the rest are choices of their own.
+        uzatvorene = 1000
+        Prva = Otvorit
+        Druha = eDane
+        Tretia = FinSprava
+        cislouno = Otvorit
+        cisloDva = eDane
+        cisloTri = FinSprava
+        Nepovoleny = 1001
+        Odmietnuta = 1002
     End Enum
 
     ''' <summary>

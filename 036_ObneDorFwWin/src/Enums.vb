@@ -8,15 +8,32 @@ Public Enum eUkoncovanie
     SaveAndClose = 1
     NoSaveAndClose = 2
     NerobNic = 3
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    eUloz = 1000
+    ZavretUlzitZmeny = 1001
+    Zavriet = 1002
 End Enum
 Public Enum eSaveStatus
     NotSaved = 0
     Saved = 1
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    Ulozene = Saved
+    NieJe = NotSaved
+    OK = Saved
+    Update = Saved
+    Uspesny = Saved
+    Notok = NotSaved
+    emNone = NotSaved
+    None = NotSaved
 End Enum
 
 Public Enum eUkoncovaciaTag
     Nic = 0
     Plus = 1
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    UkoncovaciaTag_1 = 1000
+    UkoncovaciaTag_2 = 1001
+    Enabled = 1002
 End Enum
 
 Public Enum eUlohyPodlaStavu
@@ -35,6 +52,8 @@ Public Enum enumCoRobit
     Dalsi = 3
     Predosly = 4
     Posledny = 5
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    SchvalujemObjekt = 1000
 End Enum
 
 Public Enum enumFunkcieOkna
@@ -70,6 +89,21 @@ Public Enum DropType
     File = 1
     Outlook = 2
     Text = 3
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    None = NoDrop
+    TextDrop = [Text]
+    OutlookFileDrop = Outlook
+    WindowsFileDrop = File
+    OutlookMail = Outlook
+    OutlookDropMielo = Outlook
+    ExcelDrop = 1000
+    Message = Outlook
+    Ziaden = NoDrop
+    ziadny = NoDrop
+    Dopyt = 1001
+    OnlyImages = 1002
+    StandardDrop = 1003
+    ExternySubor = File
 End Enum
 
 ''' <summary>
@@ -85,6 +119,326 @@ Public Enum EditMod
     ' Names other files of the program use for these members.
     Vymaz = 4
     showEditNode = Prezeranie
+    ' Names other files use: copy, delete, new (insert, add), viewing (browse, show, read-only), editing (update, change); the rest are modes of their own.
+    Insert = Novy
+    [New] = Novy
+    NovyZaznam = Novy
+    emNovy = Novy
+    eNovy = Novy
+    eNew = Novy
+    Add = Novy
+    NovyObjekt = Novy
+    emNew = Novy
+    Zapis = Oprava
+    Uprava = Oprava
+    Browse = Prezeranie
+    Update = Oprava
+    View = Prezeranie
+    NewRecord = Novy
+    Pridanie = Novy
+    NewMod = Novy
+    New_ = Novy
+    Copy = Kopia
+    Zobraz = Prezeranie
+    EditNew = Novy
+    NewItem = Novy
+    Editovat = Oprava
+    Zmena = Oprava
+    Opravit = Oprava
+    Prehliadanie = Prezeranie
+    EmPridaneDetail = Novy
+    emView = Prezeranie
+    Nove = Novy
+    Opravny = Oprava
+    eEdit = Oprava
+    emEdit = Oprava
+    Vloz = Novy
+    Vymazat = Vymaz
+    Duplikacia = Kopia
+    Pridat = Novy
+    NovyDoklad = Novy
+    Zobrazenie = Prezeranie
+    Duplikovat = Kopia
+    citanie = Prezeranie
+    Nový = 1000
+    Pohlad = 1001
+    NewObject = Novy
+    Create = 1002
+    Change = Oprava
+    Zobrazit = Prezeranie
+    ZAPIS_OPRAVA = Oprava
+    Prechod = 1003
+    emNovyZaznam = Novy
+    EditData = Oprava
+    EDM_New = Novy
+    Only_Read = 1004
+    Pridavanie = 1005
+    mNovyZaznam = Novy
+    Editacia = Oprava
+    [ReadOnly] = Prezeranie
+    _Edit = Oprava
+    InsertDatabaze = Novy
+    InitNew = Novy
+    eNewMod = Novy
+    NoveRiadky = Novy
+    ZmenaZaznamu = Oprava
+    Storno = 1006
+    Vytvorit = Novy
+    ModEdit = Oprava
+    Normal = 1007
+    Delete = Vymaz
+    ViewData = Prezeranie
+    NewSingleNoCommit = Novy
+    Vizual = 1008
+    None = 1009
+    ZobrazitDokladVe = Prezeranie
+    emDetail = Prezeranie
+    NovyCopy = Kopia
+    pridavaNovy = Novy
+    emEditObject = Oprava
+    IdemNovy = Novy
+    Schvalovanie = 1010
+    yes_new = Novy
+    Zaznam = 1011
+    EmEditovanieDetail = Prezeranie
+    Adding = Novy
+    pridaj = 1012
+    emKopia = Kopia
+    Clone = 1013
+    EditObject = Oprava
+    Modify = Oprava
+    AddNew = Novy
+    Kopirovat = Kopia
+    NieEditDetail = Prezeranie
+    EditDetailMod = Prezeranie
+    Modi = 1014
+    Nova = Novy
+    editNovy = Novy
+    EditovanyZaznam = Oprava
+    PridavanieRekordu = 1015
+    NovyZaznamDoSkupiny = Novy
+    Existujuci = 1016
+    Modif = Oprava
+    ZobrazeniaGrid = Prezeranie
+    Novy_zaznam = Novy
+    UpdateObject = Oprava
+    Added = Novy
+    Equals = 1017
+    eModNovy = Novy
+    eModKopia = Kopia
+    EditPolozka = Oprava
+    ZaklPolozka = 1018
+    Pozerat = 1019
+    VlozKopiu = Kopia
+    KopiaObjektu = Kopia
+    PovolenyLen = 1020
+    Klon = 1021
+    Vizualizacia = 1022
+    Rozpracovany = 1023
+    oInsert = Novy
+    EditEnabledUse = Oprava
+    EditModNew = Novy
+    EditSingleNoCommit = Oprava
+    eDis = 1024
+    Query = 1025
+    EditovatDokladVe = Oprava
+    OpravitDoklad = Oprava
+    NovyDokladZKopie = Kopia
+    Opravovat = Oprava
+    EditNewObject = Novy
+    Pridavaj = 1026
+    Koreguj = 1027
+    EcZobrazit = Prezeranie
+    ModNew = Novy
+    ModDuplicate = 1028
+    REDIT = Oprava
+    NewData = Novy
+    cNovy = Novy
+    Read = 1029
+    emNewObject = Novy
+    NewObjekt = Novy
+    EditObjekt = Oprava
+    NewDefault = Novy
+    NewStart = Novy
+    EditStart = Oprava
+    HladamOpakovane = 1030
+    Aktualizacia = 1031
+    Pouzivatel = 1032
+    PrezobrazenieHistorie = Prezeranie
+    NovyEdit = Novy
+    Mazanie = 1033
+    Vkladanie = 1034
+    eAddNew = Novy
+    eEditParovyList = Oprava
+    EditMod_1_Edit = Oprava
+    EditMod = Oprava
+    VytvaratNovyDetailAleboZvolHlavny = Novy
+    VytvaratNovyDetailIneVymazHlavny = Vymaz
+    emApply = 1035
+    EditPrecitane = Prezeranie
+    emEditovat = Oprava
+    InsertMod = Novy
+    EmUpravy = Oprava
+    mOpravaZaznamu = Oprava
+    LenPrehliadanie = Prezeranie
+    Parameter = 1036
+    EM_Read = 1037
+    eView = Prezeranie
+    eNovyCopy = Kopia
+    eZmena = Oprava
+    emZobraz = Prezeranie
+    EM_New = Novy
+    Zmazat = Vymaz
+    EmZobrazovacNovehoRiadku = Novy
+    UpravaZaznamu = Oprava
+    NovyZaznamBezParametra = Novy
+    NewRec = Novy
+    Beh = 1038
+    Startup = 1039
+    lENMNovy = Novy
+    lENMvymazat = Vymaz
+    oprav = Oprava
+    Link = 1040
+    KopirovatZaznam = Kopia
+    ZobrazenieData = Prezeranie
+    NastaveniaVzhladufiltra = 1041
+    InsertBuffer = Novy
+    EditDatabaze = Oprava
+    EDM_Change = Oprava
+    AllOnlyRead = 1042
+    emOprava = Oprava
+    InplaceEdit = Oprava
+    WithEditForm = Oprava
+    REGEDIT = Oprava
+    OpravitZaznam = Oprava
+    Search = 1043
+    EditovanieRekordu = Oprava
+    EditDetail = Prezeranie
+    ViewDetail = Prezeranie
+    DisplayMod = 1044
+    PridajHodnotyXpo = 1045
+    eEditEdit = Oprava
+    Populated = 1046
+    vPridavany = 1047
+    NoveZaznamy = Novy
+    pNovy = Novy
+    New_Empty = Novy
+    CreateNew = Novy
+    Standard = 1048
+    EM_Novy = Novy
+    ManyToMany = 1049
+    oNewNotContinueForm = Novy
+    pridavam = 1050
+    TlacitkoNovy = Novy
+    Newly = Novy
+    ModProNovy = Novy
+    enExistingObject = 1051
+    enNewObject = Novy
+    eCopy = Kopia
+    emNovyText = Novy
+    ZobrazitNovy = Novy
+    ZobrazitOpravu = Prezeranie
+    eEMZmena = Oprava
+    PrototypovanieDo = 1052
+    ADD_VIEW = Novy
+    modInsert = Novy
+    DalsiaPolozka = 1053
+    EditNovyCopy = Kopia
+    eTlac = 1054
+    NoInicialized = 1055
+    Prehliada = Prezeranie
+    NewObj = Novy
+    EditovatExistujuci = Oprava
+    OpravaZaznamu = Oprava
+    ProtokolZD = 1056
+    Nova_na_zaklade = Novy
+    [Select] = 1057
+    Print = 1058
+    AppendNew = Novy
+    EditControlsMinimal = Oprava
+    FDovnitr = 1059
+    Angazmanovy = Novy
+    ImportFENREVEL = 1060
+    AddEditRead = Novy
+    edNovy = Novy
+    NovyModalnyZaznam = Novy
+    ModNormalVNovom = 1061
+    ExistujuciObjekt = 1062
+    cemNovy = Novy
+    OnlyForView = Prezeranie
+    EditOld = Oprava
+    NewCopy = Kopia
+    Show = Prezeranie
+    edit_ = Oprava
+    insert_ = Novy
+    eAdd = Novy
+    Tlac = 1063
+    eEditZaznamu = Oprava
+    emUpravit = Oprava
+    Internal = 1064
+    ZmenaObjektu = Oprava
+    NoveZalozenie = Novy
+    Opravovanie = Oprava
+    DialogOnly = 1065
+    EditOnly = Oprava
+    AddOnly = Novy
+    AddOrEdit = Novy
+    editStandard = Oprava
+    InsertDoklBlok = Novy
+    UpdateDoklBlok = Oprava
+    EditModNone = Oprava
+    editmodSystemovy = Oprava
+    EditPol2 = Oprava
+    EditovatExistujuciObjekt = Oprava
+    Reading = 1066
+    CopyMod = Kopia
+    UpdateMod = Oprava
+    emUprava = Oprava
+    emPrevzaty = 1067
+    eModUpravit = Oprava
+    CopyNew = Kopia
+    EcNovy = Novy
+    EcKopirovatNovy = Kopia
+    EcZmena = Oprava
+    ModView = Prezeranie
+    Append = 1068
+    InternalEditACopyObjects = Kopia
+    INI = 1069
+    CHILD_EDIT = Oprava
+    EM_NewObject = Novy
+    CopyData = Kopia
+    eRead = 1070
+    Opravovaju_vypnuty = Oprava
+    Modal = 1071
+    OtvorRezimPrezerania = Prezeranie
+    OtvorRezimUpravy = Oprava
+    edmInsert = Novy
+    eReadonly = Prezeranie
+    emInsert = Novy
+    emCopy = Kopia
+    elNovy = Novy
+    eOprava = Oprava
+    rim_Novy = Novy
+    rim_Prehliadanie = Prezeranie
+    OnlyEdit = Oprava
+    emNova = Novy
+    prezerat = Prezeranie
+    InsertM = Novy
+    emLubovolny = 1072
+    Edit_Insert = Novy
+    enNovy = Novy
+    enZobrazeni = Prezeranie
+    emNewRecord = Novy
+    New_CreateDoc = Novy
+    Dopyt = 1073
+    NULS = 1074
+    cIBA_Prezeraj = Prezeranie
+    MasterDetail = Prezeranie
+    vytvaranie_noveho = Novy
+    emLock = 1075
+    emEditNovy = Novy
+    TlacPodlaAnalyzySql = 1076
+    POR_NEW = Novy
 End Enum
 
 Public Enum FindMode
@@ -140,6 +494,8 @@ Public Enum eTypOperacie
     Presun = 1
     Editácia = 2
     Výmaz = 3
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    Vymazavanie = 1000
 End Enum
 
 
@@ -199,6 +555,112 @@ Public Enum eAkeZaznamyGridu
     ''' </summary>
     <ComponentModel.Description("Vybrané záznamy alebo aktuálny")>
     OznaceneZaznamyAleboAktualnyZaznam = 7
+    ' Names other files use: none, the current record, all (shown, filtered), marked with X, the selected ones; the rest are sets of their own.
+    AktualnyZaznamGrid = AktualnyZaznam
+    Oznacene = OznaceneZaznamy
+    ZTohoZaznamu = AktualnyZaznam
+    EditovanyDoklad = AktualnyZaznam
+    Aky1 = Ziadne
+    VsetkyZaznamyGrid = Vsetky
+    Vybrane = OznaceneZaznamy
+    OznaceneZaznamyOznacovacimStlpcomX = SpolocnaZnackaX
+    OznaceneZaznamyOznacovacimStlpcomV = OznaceneZaznamy
+    OznaceneRiadky = OznaceneZaznamy
+    AkeZaznamyGridu = 1000
+    SelectovaneRiadky = OznaceneZaznamy
+    Nedefinovane = Ziadne
+    Ziaden = Ziadne
+    PracovnyPomer = 1001
+    akeXZaznamov = 1002
+    Sfokusovane_oznacene = AktualnyZaznam
+    Vlastne_oznacene = OznaceneZaznamy
+    Selected = OznaceneZaznamy
+    eZOznaceneXkou = SpolocnaZnackaX
+    RadioVybranyAleboOznaceny = OznaceneZaznamy
+    Neuvedene = Ziadne
+    ZaZobrazene = Vsetky
+    PodlaFiltrov = Vsetky
+    VsetkyBezFiltra = Vsetky
+    Vsek = Vsetky
+    VybraneObjekty = OznaceneZaznamy
+    VybraneZaznamyGridu = OznaceneZaznamy
+    ZatvoreneVypnuteGrupovanie = 1003
+    Empty = Ziadne
+    Samostatny_list = 1004
+    VsetkyUloh = Vsetky
+    VsetkyVynechanePriznakom = Vsetky
+    cePodpis = 1005
+    file = 1006
+    Tyzden = 1007
+    Faktura = 1008
+    Zakladne = 1009
+    VsetkyOkremTlacak = Vsetky
+    _StandardneZaznamy = 1010
+    eLenZaskrtnute = 1011
+    eVybrate = 1012
+    PopPoVyber = 1013
+    KlucPrihlasenyToSubBez_ = 1014
+    Uctovanie = 1015
+    KlasifikacnyZaznam = 1016
+    Nevybrany = OznaceneZaznamy
+    ocitane = 1017
+    odfiltrovane = Vsetky
+    sucetSuma = 1018
+    oznaceneUzivatelom = OznaceneZaznamy
+    OznaceneVGride = OznaceneZaznamy
+    All = Vsetky
+    eVsetkyAleboJedenNevyhnutny = Vsetky
+    Ziadne19 = Ziadne
+    ZaznamyOznacene = OznaceneZaznamy
+    ZaznamyVsetky = Vsetky
+    ZaznamyZaSparovanieMemo = 1019
+    aZoznamVybrate = 1020
+    aIdeOznaceneX = SpolocnaZnackaX
+    aIdeOznaceneOsobneUserom = OznaceneZaznamy
+    VstupMAMI = 1021
+    A_Oznacene = OznaceneZaznamy
+    JedenZaznam = 1022
+    focusRow = AktualnyZaznam
+    UkazZakaznikaKartu = 1023
+    Objednavka = 1024
+    agTlacVybrzaznamy = 1025
+    Aktualny = AktualnyZaznam
+    len_zvolene_kurzorom = 1026
+    iba_oznacene = OznaceneZaznamy
+    iba_moje = 1027
+    eZOznacene = OznaceneZaznamy
+    eVsetky = Vsetky
+    eZOznaceneVkou = OznaceneZaznamy
+    SestavLikvidacnyList = 1028
+    VsetkyBezOpakovani = Vsetky
+    DlgtTypTlace = 1029
+    ObjektyZoznamu = 1030
+    Ake_se_Zaškrtnuté = 1031
+    Ake_sú_vyfiltrované = Vsetky
+    VybraneZaznamy = OznaceneZaznamy
+    EditDetailZaznam = 1032
+    VybranaSkupinaZaznamov = OznaceneZaznamy
+    AkeMnozstvoObjednane = 1033
+    VybratVyfiltrovanie = Vsetky
+    VybratVyfiltrovanie_Aj_Vybrane = Vsetky
+    SoVybranimVTlaciSubore_id = OznaceneZaznamy
+    IbaVyfiltrovaneZaznamy = Vsetky
+    ako_vybrane = OznaceneZaznamy
+    ako_aktualny_zaznam = AktualnyZaznam
+    ako_filter = 1034
+    ako_vsetky = Vsetky
+    Manualne = 1035
+    FilteredTovary = 1036
+    VsetkyGrid = Vsetky
+    VybraneARozkliknute = OznaceneZaznamy
+    Sumar = 1037
+    Tie = 1038
+    VybratOznac = 1039
+    VybratVsetko = Vsetky
+    OznacVsetko = Vsetky
+    OznacVybrat = 1040
+    ZoznamVynechat = 1041
+    poslednaVybranaKolekciaZaznamovSelneRix = SpolocnaZnackaX
 End Enum
 
 Public Enum eSablonaTyp
@@ -216,6 +678,13 @@ Public Enum OnOffTlac
     Disabled
     NoVisible
     Visible
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    WaitingOnOn = 1000
+    EnOff = Disabled
+    Zapnute = Enabled
+    Vypnute = Disabled
+    VisibleFalse = NoVisible
+    VisibleTrue = Visible
 End Enum
 
 ''' <summary>
@@ -226,6 +695,31 @@ Public Enum OdpovedPredSaved
     Pokracuj = 1
     VratTrue = 0
     VratFalse = -1
+    ' Names other files use: cancel the saving (return False), or go on saving; the rest are answers of their own.
+    Cancel = VratFalse
+    Zrus = VratFalse
+    OK = Pokracuj
+    Yes = Pokracuj
+    NeukladaťPoukH = 1000
+    Zrusit = VratFalse
+    OdvolajNastavenia = VratFalse
+    Pokracovat = Pokracuj
+    ONo_cancel = VratFalse
+    OYes_continue = Pokracuj
+    UložPoukAkNjeChyba = 1001
+    Dalej = Pokracuj
+    Vyrieseny = Pokracuj
+    Nezapisat = VratFalse
+    Zapisat = Pokracuj
+    ZrusitUlozenie = VratFalse
+    NieOdpoved = VratFalse
+    Ano = Pokracuj
+    UlozitZaznam = Pokracuj
+    AnoSave = Pokracuj
+    EnabledSave = Pokracuj
+    Normal = VratFalse
+    Neulozit = VratFalse
+    Ulozit = Pokracuj
 End Enum
 
 ''' <summary>
@@ -236,6 +730,38 @@ Public Enum eFormRezim
     Vyber = 0
     Relacia1_N = 1
     RelaciaM_N
+    ' Names other files use: not set, choosing (1:N, M:N, plain); the rest (view, edit, new, normal) are modes of their own.
+    Browse = 1000
+    Novy = 1001
+    VyberCisleniky_1N = Relacia1_N
+    VyberCisleniky_MN = RelaciaM_N
+    Insert = 1002
+    Edit = 1003
+    Prehliadanie = 1004
+    VyberPolozky = Vyber
+    Zobrazenie = 1005
+    Vyberovy = Vyber
+    Prezeranie = 1006
+    Normal = 1007
+    BezRezimu = Nedefinovany
+    Adding = 1008
+    SeznamZaznamu = 1009
+    ZobrazenieVyberu = Vyber
+    [readonly] = 1010
+    Undefined = Nedefinovany
+    PREHLIADKA = 1011
+    VyberCisleniky = Vyber
+    NovyZaznam = 1012
+    [Select] = Vyber
+    Browser = 1013
+    Katalogovat = Vyber
+    REZIM_NORMAL = RelaciaM_N
+    Zobrazit = 1014
+    zobrazit_zaznam = 1015
+    DisplayOnly = 1016
+    Multiselect = Vyber
+    RezimVyber = Vyber
+    RE_EDITTABULKA = 1017
 End Enum
 ''' <summary>
 ''' The members after Nedefinovany count up from it: Parent 0, Vyber 1, ChildPanel 2, ChildEdit 3,
@@ -427,6 +953,13 @@ Public Enum LauncherType
     ''' Any other process
     ''' </summary>
     Other
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    AppWin = 1000
+    Rozpis = 1001
+    Schodzka = 1002
+    Reporty = 1003
+    RPZobraz = 1004
+    Objednavky = 1005
 End Enum
 
 Public Enum eRocnaSposob
@@ -434,6 +967,23 @@ Public Enum eRocnaSposob
     ZmenaObdobia = 1
     NasledujuciRok = 2
     ReverznaRocna = 3
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    InicializaciaRoka = 1000
+    Jednoduchy_prechod_do_noveho_roka = NasledujuciRok
+    Reverzna = ReverznaRocna
+    Nie = 1001
+    Aktualizacia = 1002
+    Inicializacia = 1003
+    Nic = 1004
+    LabelControlPuvodnychSposob = 1005
+    AktualizaciaRokData = 1006
+    pRocna = 1007
+    PrepocetRoka = 1008
+    ZatvaranieRoka = 1009
+    Naozaj = 1010
+    AkoFENREVEL = 1011
+    AkoPU = 1012
+    AkoJU = 1013
 End Enum
 
 ''' <summary>
@@ -444,6 +994,9 @@ End Enum
 Public Enum DisabledUiControls
     None = 0
     Address = 1
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    DisabledCiastkovyAdresaDorucenia = 1000
+    Polozky = 1001
 End Enum
 
 Public Enum eIDTlacitka
@@ -451,6 +1004,30 @@ Public Enum eIDTlacitka
     UlozDoPriloh = 1
     DajNazovExportFile = 2
     ExportNFiles = 3
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    PDF = 1000
+    Tlacit = 1001
+    Tlac = 1002
+    MasterTabulkaFormPlusAdresa = 1003
+    TlacNahlad = 1004
+    eZmazat = 1005
+    UlozDoPrilohy = 1006
+    _BtnTlacitPoc = 1007
+    Save = 1008
+    Export = 1009
+    Oblast = 1010
+    rb_RozvrhOdstavok = 1011
+    PrintBtn3 = 1012
+    Stlac = 1013
+    subNahladovy = 1014
+    VyberTlacZGridu = 1015
+    ePZobraz = 1016
+    cmdExcel = 1017
+    EditExport = 1018
+    TlacPr_Naspat = 1019
+    Tlacitko_Navrh = 1020
+    ID_VYTVOR = 1021
+    TlacitkoTlacitZostavy = 1022
 End Enum
 
 ''' <summary>
@@ -464,6 +1041,28 @@ Public Enum eTypSpracovania
     Snap = 4
     Dashboard
     File
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    KazdyDeklTovarOsobitneSkladoveDoklady = 1000
+    Pravidelny = 1001
+    Export = 1002
+    KartyExp = 1003
+    Minimalizovany = 1004
+    ObjImp = 1005
+    Organizacie = 1006
+    StavyObjExp = 1007
+    AllToys = 1008
+    SkladoveKarty = 1009
+    XMLExport_C_CarVipmart = 1010
+    T_elektronika = 1011
+    PodlaSluzby = 1012
+    spracovaniaFeed = 1013
+    TU_spracujStavyObjednavok = 1014
+    Generator = 1015
+    CenovePonukyExp = 1016
+    ObjektyExp = 1017
+    XML_CSV = 1018
+    BezSpracovania = 1019
+    Obce = 1020
 End Enum
 
 Public Enum eBiExcelFunkcia
@@ -472,6 +1071,22 @@ Public Enum eBiExcelFunkcia
     Open = 2
     ResetToDefault = 9
     Parametre = 20
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    DefaultPodlaVlastDef = 1000
+    AktualizujBezPrehladu = 1001
+    OtvorVExceli = 1002
+    OtvorPreParametre = 1003
+    NewClick = 1004
+    UpdateKontingencnaOFF = 1005
+    BageziaSimple01 = 1006
+    NastaveniaDB = 1007
+    OpenKT = 1008
+    ExcelOdpovedne = 1009
+    OtvorExcel = 1010
+    VytvorExcel = 1011
+    Kratke_Tabulky = 1012
+    Obnovit_Data = 1013
+    Excel_Default = 1014
 End Enum
 
 Public Enum eTypTlaceCo
@@ -501,6 +1116,9 @@ Public Enum Moznosti
     Skryt = -1
     Predvolene = 0
     Zobrazit = 1
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    Split = 1000
+    Contains = 1001
 End Enum
 
 ''' <summary>What an item of the full-text result menu does: edit the found record, or go to it in its list.</summary>

@@ -14,5 +14,15 @@ Namespace Pouzivane.Enums
         Skryt = Moznosti.Skryt
         Predvolene = Moznosti.Predvolene
         Zobrazit = Moznosti.Zobrazit
+        ' Further names other files use; each has a value of its own (none of the cases above).
+        NoItems = Skryt
+        [Default] = Predvolene
+        No = Skryt
+        Automaticky = Predvolene
+        Nezobrazen = Skryt
+        ZobrazAutoProgressBar = Zobrazit
+        ObjektoveUdajeOblast = 1000
+        Nic = Skryt
+        iNic = Skryt
     End Enum
 End Namespace

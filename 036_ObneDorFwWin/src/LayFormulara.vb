@@ -1246,6 +1246,8 @@ Public Class LayFormulara
     Public Enum LayoutAction
         Save
         Restore
+        ' Further names other files use; each has a value of its own (none of the cases above).
+        NASTAV = 1000
     End Enum
 
 

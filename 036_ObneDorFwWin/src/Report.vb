@@ -31,11 +31,17 @@ Public Class TypExportuRpt
         Xlsx
         Html
         Png
+        ' Further names other files use; each has a value of its own (none of the cases above).
+        xlRtf = 1000
+        RichText = 1001
     End Enum
 
     Public Enum eTypDesigneru
         Clasic
         Ribbon
+        ' Further names other files use; each has a value of its own (none of the cases above).
+        RibbonDesigner = 1000
+        ClasicDesigner = 1001
     End Enum
 End Class
 

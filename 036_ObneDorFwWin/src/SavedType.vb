@@ -7,4 +7,13 @@ Public Enum SavedType
     SaveOnly = 1
     SaveAndClose = 2
     SaveClosingForm = 3
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    Save = SaveOnly
+    Ulozene = SaveOnly
+    Saved = SaveOnly
+    Insert = SaveOnly
+    Ulozenie = SaveOnly
+    save_ = SaveOnly
+    Existing = SaveOnly
+    Close = SaveAndClose
 End Enum

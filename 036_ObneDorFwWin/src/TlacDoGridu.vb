@@ -15,6 +15,16 @@ Public Class TlacDoGridu
         Obchodne_nakupPoDokladoch = 5
         <ComponentModel.Description("Vymazané záznamy")>
         VymazaneZaznamy = 9999
+        ' Further names other files use; each has a value of its own (none of the cases above).
+        NepohyblivaZasoba = 1000
+        KartaPohybyPO = 1001
+        KartaPohybyPD = 1002
+        KartaPohybyDO = 1003
+        KartaPohybyDD = 1004
+        PrehladStavULimit = 1005
+        PrehladStavULimitOPlneniPoDatumoch = 1006
+        PrehladStavKvoKopie = 1007
+        PrehladStavKvoKopieOPlneniPoDatumoch = 1008
     End Enum
 
 #Region "public ..."

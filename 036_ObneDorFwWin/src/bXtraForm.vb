@@ -558,6 +558,21 @@ Partial Public Class bXtraForm
         TlacitkoDalsi
         TlacitkoUlozit
         TlacitkoZrusit
+        ' Further names other files use; each has a value of its own (none of the cases above).
+        HladajControlZvysujIndex = 1000
+        UzaverCyklu = 1001
+        ZrusRiadkyAOpakujFokusNaPrveNevyplnenePole = 1002
+        Riadky = 1003
+        aktivnyControl = 1004
+        Iba_Vo_Vnutri = 1005
+        Pohyb = 1006
+        PrejditNaDalsiuPolozku = 1007
+        CurrentPage = 1008
+        VypnuteCyklovanie = 1009
+        ENTER = 1010
+        VnorenyCyklus = 1011
+        Osetruje = 1012
+        IgnorovatTlacitka = 1013
     End Enum
     Private _EnterCyklus As eEnterCyklus
     Public Property EnterCyklus As eEnterCyklus
