@@ -79,6 +79,11 @@ Public Module Systemove
         Process.Start(New ProcessStartInfo(pLink) With {.UseShellExecute = True})
     End Sub
 
+    ''' <summary> Otvorí súbor v programe, ktorý má systém pre jeho typ (napr. náhľad e-faktúry). Written from its callers. </summary>
+    Public Sub OtvorSubor(ByVal pSubor As String)
+        Process.Start(New ProcessStartInfo(pSubor) With {.UseShellExecute = True})
+    End Sub
+
     ''' <summary> Otvorí priečinok v správcovi súborov. </summary>
     Public Sub OtvorPriecinok(ByVal pPriecinok As String, Optional ByVal pStyl As ProcessWindowStyle = ProcessWindowStyle.Normal)
         Process.Start(New ProcessStartInfo(pPriecinok) With {.UseShellExecute = True, .WindowStyle = pStyl})

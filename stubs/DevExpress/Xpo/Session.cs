@@ -17,7 +17,7 @@ using DevExpress.Xpo.Metadata;
 namespace DevExpress.Xpo
 {
     public enum LockingOption { None, Optimistic }
-    public enum OptimisticLockingReadBehavior { Default, Ignore, ReloadObject, Mixed, ThrowException, MergeCollisionIgnore, MergeCollisionThrowException, MergeCollisionReload }
+    public enum OptimisticLockingReadBehavior { Default, Ignore, ReloadObject, Mixed, ThrowException, MergeCollisionIgnore, MergeCollisionThrowException, MergeCollisionReload, ConfigureLockingOnTransaction }
     public enum PersistentCriteriaEvaluationBehavior { BeforeTransaction, InTransaction }
     public enum IdentityMapBehavior { Default, Weak, Strong }
 
