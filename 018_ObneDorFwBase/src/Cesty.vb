@@ -296,7 +296,7 @@ Partial Public Class Cesty
     ''' aj lokálny (Usr, LocAppData), takže predvolené súbory dodané s programom sa nájdu pre oba.
     ''' </summary>
     Public Function DefaultDir(ByVal pTyp As eTypDefault, ByVal pKde As EnumDefDir) As String
-        Return Priecinok(Adresar, "Default", pTyp.ToString)
+        Return Priecinok(Adresar, "Default", NazovHodnoty(pTyp))
     End Function
 
 End Class

@@ -26,7 +26,7 @@ Public Module EnumExtensions
 		' time.
 		If Not GetType(T).IsEnum Then Throw New ArgumentException("Typ musí byť typu Enum.")
 
-		Dim hodnota As String = enumValue.ToString()
+		Dim hodnota As String = NazovHodnoty(CType(CObj(enumValue), [Enum]))
 		Dim pole = GetType(T).GetField(hodnota)
 		' Combined flag values and undefined numbers have no matching field, so they fall back
 		' like a member without a description.

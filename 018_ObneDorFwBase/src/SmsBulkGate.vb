@@ -24,9 +24,9 @@ Partial Public NotInheritable Class SmsBulkGate
         ''' <summary> Výsledok sa nepodarilo jednoznačne zistiť (napr. časový limit alebo chyba spojenia). </summary>
         Neznamy = 3
         ' Further names other files use; each has a value of its own (none of the cases above).
-        PrijateNaSpracovanie = 1000
-        Zamietnute = 1001
-        NejasnyVysledok = 1002
+        <Global.System.ComponentModel.Browsable(False)> PrijateNaSpracovanie = 1000
+        <Global.System.ComponentModel.Browsable(False)> Zamietnute = 1001
+        <Global.System.ComponentModel.Browsable(False)> NejasnyVysledok = 1002
     End Enum
 
     ''' <summary> Výsledok komunikácie s BulkGate konzumentovi služby. </summary>

@@ -12,5 +12,5 @@ Public Enum TypHovoru
     <Description("Odchádzajúci")> Odchadzajuci = 2
     <Description("Interný")> Interny = 3
     ' Further names other files use; each has a value of its own (none of the cases above).
-    GetDescription = 1000
+    <Global.System.ComponentModel.Browsable(False)> GetDescription = 1000
 End Enum

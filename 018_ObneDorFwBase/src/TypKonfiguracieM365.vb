@@ -7,7 +7,7 @@ Public Enum TypKonfiguracieM365
     Systemova
     Uzivatelska
     ' Further names other files use; each has a value of its own (none of the cases above).
-    MAILY_WEB = 1000
-    Microsoft365 = 1001
+    <Global.System.ComponentModel.Browsable(False)> MAILY_WEB = 1000
+    <Global.System.ComponentModel.Browsable(False)> Microsoft365 = 1001
     ZakladnaKonfiguracia = Systemova
 End Enum

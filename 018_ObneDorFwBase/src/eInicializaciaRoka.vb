@@ -12,21 +12,21 @@ Public Enum eInicializaciaRoka
     Inicializacia = Vyžadovaná
     Neinicializovane = Zakázaná
     Aktualizacia = Povolená
-    Prechod = 10
-    Rocna = 11
+    <Global.System.ComponentModel.Browsable(False)> Prechod = 10
+    <Global.System.ComponentModel.Browsable(False)> Rocna = 11
     Inicializovane = Povolená
     Aktualny = Povolená
     InicializaciaPrvehoRoka = Vyžadovaná
     Inicializovat = Vyžadovaná
     Aktualizovat = Povolená
-    PrechodNaMapy = 12
+    <Global.System.ComponentModel.Browsable(False)> PrechodNaMapy = 12
     InicializovanyRok = Povolená
-    PoziciaUctuJeUzatvorena = 13
+    <Global.System.ComponentModel.Browsable(False)> PoziciaUctuJeUzatvorena = 13
     NeInicializovat = Zakázaná
     Nezacata = Zakázaná
     Nic = Ziadna
     [Stop] = Zakázaná
     Nepovolene = Zakázaná
     Nedefinovane = Ziadna
-    ZostatkyNaSklade = 14
+    <Global.System.ComponentModel.Browsable(False)> ZostatkyNaSklade = 14
 End Enum

@@ -5,5 +5,5 @@ Public Enum eMailyCoRobit
     Odoslat = 0
     IbaZobrazit = 1
     ' Further names other files use; each has a value of its own (none of the cases above).
-    Display = 1000
+    <Global.System.ComponentModel.Browsable(False)> Display = 1000
 End Enum

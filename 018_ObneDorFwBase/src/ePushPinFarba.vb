@@ -15,9 +15,9 @@ Public Enum ePushPinFarba
     ' Names other files use for the colours above, and pins of their own.
     cOranzovaSnimka = Oranzova
     cZelenaSnimka = Zelena
-    Pass = 100
-    Aktualny = 101
-    Vybrany = 102
-    Domov = 103
+    <Global.System.ComponentModel.Browsable(False)> Pass = 100
+    <Global.System.ComponentModel.Browsable(False)> Aktualny = 101
+    <Global.System.ComponentModel.Browsable(False)> Vybrany = 102
+    <Global.System.ComponentModel.Browsable(False)> Domov = 103
     Purple = Fialova
 End Enum

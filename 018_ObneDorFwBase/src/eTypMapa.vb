@@ -15,7 +15,7 @@ Public Enum eTypMapa
     Road = Normal
     BingMap = Normal
     Vsetko = Kombinovana
-    MapaTak = 1000
+    <Global.System.ComponentModel.Browsable(False)> MapaTak = 1000
     VsetkyTriedy = Kombinovana
     StandardZakladna = Normal
 End Enum

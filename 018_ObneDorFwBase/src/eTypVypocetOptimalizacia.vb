@@ -9,8 +9,8 @@ Public Enum eTypVypocetOptimalizacia
     ' Further names other files use; each has a value of its own (none of the cases above).
     Vzdialenost = Najkratsia
     RychloVhpd = Najrichlejsia
-    Tranzitny = 1000
-    Preddef = 1001
-    Denna = 1002
+    <Global.System.ComponentModel.Browsable(False)> Tranzitny = 1000
+    <Global.System.ComponentModel.Browsable(False)> Preddef = 1001
+    <Global.System.ComponentModel.Browsable(False)> Denna = 1002
     Kratka = Najkratsia
 End Enum

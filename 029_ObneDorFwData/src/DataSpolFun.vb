@@ -1796,7 +1796,7 @@ Public Class DataSpolFun
         typyKtorePouzivamJaAKtorePouzivajuMna = 1
         typyKtorePouzivamJaVrataneNepriamychVaziebAkoChildKolekcie = 2
         ' Further names other files use; each has a value of its own (none of the cases above).
-        TypyNaMazanie = 1000
+        <Global.System.ComponentModel.Browsable(False)> TypyNaMazanie = 1000
     End Enum
 
 

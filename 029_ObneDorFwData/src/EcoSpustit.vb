@@ -25,11 +25,11 @@ Public Enum EcoSpustit
     NaPoslednejVerzii = Konverzia
     nic = Nespustit
     Aktualizuj = Konverzia
-    Zaznamenat = 100
+    <Global.System.ComponentModel.Browsable(False)> Zaznamenat = 100
     Konvertuj = Konverzia
-    BezTestovOrTransakci = 101
-    IgnorovatPrepinacTestyKontroly = 102
+    <Global.System.ComponentModel.Browsable(False)> BezTestovOrTransakci = 101
+    <Global.System.ComponentModel.Browsable(False)> IgnorovatPrepinacTestyKontroly = 102
     AutomatickaPoZmene = Konverzia
-    EditWinUI = 103
+    <Global.System.ComponentModel.Browsable(False)> EditWinUI = 103
     NovaDatabaza = Vsetko
 End Enum

@@ -78,12 +78,12 @@ Public Class EnumHelper
     End If
 
     Dim lDict As New Dictionary(Of String, [Enum])()
-    Dim c As Array = System.Enum.GetValues(type)
+    Dim c As Array = HodnotyEnumu(type)
 
     ' Keys come from ToString of each value; two members with the same value give the same name
     ' and Add throws.
     For Each lCap As [Enum] In c
-      lDict.Add(lCap.ToString, lCap)
+      lDict.Add(NazovHodnoty(lCap), lCap)
     Next
 
     Return lDict
@@ -102,7 +102,7 @@ Public Class EnumHelper
 
     Dim lDict As New Dictionary(Of String, [Enum])()
     ' A member without a Description is keyed by its name. Equal descriptions collide in Add.
-    Dim c As Array = System.Enum.GetValues(type)
+    Dim c As Array = HodnotyEnumu(type)
 
     For Each lCap As [Enum] In c
       '' povodne dict description: hodnota enumu 
@@ -124,7 +124,7 @@ Public Class EnumHelper
     End If
 
     Dim a As New ArrayList()
-    Dim c As Array = System.Enum.GetValues(type)
+    Dim c As Array = HodnotyEnumu(type)
 
     For Each lCap As [Enum] In c
       ' KeyValuePair.ToString yields "[value, description]", which GetEnumByText searches with
@@ -137,7 +137,7 @@ Public Class EnumHelper
 
 #Disable Warning CA1043 ' Indexers should not be multidimensional
   Public Shared Function ItemsToList(Of T)() As List(Of T)
-    Return System.Enum.GetValues(GetType(T)).Cast(Of T)().ToList()
+    Return HodnotyEnumu(GetType(T)).Cast(Of T)().ToList()
   End Function
 #Enable Warning CA1043 ' Indexers should not be multidimensional
 
@@ -157,7 +157,7 @@ Public Class EnumHelper
       If ChcemPrazdnyPopis = True Then Return String.Empty Else Return Nothing
     End If
 
-    Dim lValue = enumValue.ToString()
+    Dim lValue = NazovHodnoty(enumValue)
     Dim fInfo As FieldInfo = enumValue.GetType().GetField(lValue)
     If fInfo Is Nothing Then
       If ChcemPrazdnyPopis = True Then Return String.Empty Else Return Nothing
@@ -197,7 +197,7 @@ Public Class EnumHelper
     OrderBy = Nothing
 
     ' pEnum must be non-null and a single defined member, because fInfo is used without a check.
-    Dim fInfo As FieldInfo = pEnum.GetType().GetField(pEnum.ToString())
+    Dim fInfo As FieldInfo = pEnum.GetType().GetField(NazovHodnoty(pEnum))
     ' vlastne nacita atribut nad enum hodnotou
     Dim CustomAttrs As Object() = fInfo.GetCustomAttributes(GetType(OrderByValueAttribute), False)
 
@@ -221,7 +221,7 @@ Public Class EnumHelper
     Dim OrderBy As Integer?
 
     ' Counts only members that carry OrderByValueAttribute.
-    For Each lCap As [Enum] In [System].Enum.GetValues(Typ)
+    For Each lCap As [Enum] In HodnotyEnumu(Typ)
       OrderBy = GetOrderByValue(lCap)
       If (OrderBy.HasValue) Then Pocet += 1
     Next
@@ -242,7 +242,7 @@ Public Class EnumHelper
     Dim lCap As [Enum]
     Dim OrderBy As Integer?
 
-    For Each lCap In System.Enum.GetValues(Typ)
+    For Each lCap In HodnotyEnumu(Typ)
       OrderBy = GetOrderByValue(lCap)
       If (OrderBy.HasValue) Then
         ' OrderBy numbers must be unique within the type, otherwise Add throws.
@@ -254,7 +254,7 @@ Public Class EnumHelper
     ' Ascending by OrderBy. For A=3, B=1, C=2 the result is "B", "C", "A"; members without the
     ' attribute are left out.
     For Each lCapitem In dict.OrderBy(Function(x) x.Key)
-      List.Add([System].Enum.GetName(Typ, lCapitem.Value))
+      List.Add(NazovHodnoty(lCapitem.Value))
     Next
 
     Return List.ToArray
@@ -268,7 +268,7 @@ Public Class EnumHelper
   ''' <param name="ChcemVsetky">ak true, vrati pocet vsetkych, inak vrati len tie, ktore maju description</param>
   ''' <returns></returns>
   Public Shared Function GetCount(Typ As Type, ChcemVsetky As Boolean) As Integer
-    Dim EnumArray = [System].Enum.GetValues(Typ)
+    Dim EnumArray = HodnotyEnumu(Typ)
     Dim Popis As String
     Dim InicPopis As Integer
     Dim Pocet As Integer = EnumArray.Length
@@ -291,7 +291,7 @@ Public Class EnumHelper
 #Enable Warning CA1062 ' Validate arguments of public methods
     ' Items are appended to the existing ones, so a second call adds every member again. lEnumType
     ' must be an enum or GetNames throws.
-    For Each lEnumMember As String In [Enum].GetNames(lEnumType)
+    For Each lEnumMember As String In NazvyEnumu(lEnumType)
       lImageComboBoxEdit.Properties.Items.Add(
                            New Controls.ImageComboBoxItem(
                            EnumTranslator.GetTranslation(lEnumType, lEnumMember),
@@ -303,7 +303,7 @@ Public Class EnumHelper
   Public Shared Sub FillRepositoryImageComboBoxWithEnum(ByRef lRepositoryImageComboBoxEdit As RepositoryItemImageComboBox, lEnumType As Type)
     ' Unlike FillImageComboBoxWithEnum, a non-enum type is ignored silently here.
     If lEnumType.IsEnum = False Then Exit Sub
-    For Each lEnumMember As String In [Enum].GetNames(lEnumType)
+    For Each lEnumMember As String In NazvyEnumu(lEnumType)
       lRepositoryImageComboBoxEdit.Items.Add(
                            New Controls.ImageComboBoxItem(
                            EnumTranslator.GetTranslation(lEnumType, lEnumMember),

@@ -10,7 +10,8 @@ Imports System.Runtime.CompilerServices
 Public Class EnumTranslator
   Public Shared Function GetTranslation(Of T)(lValue As Object) As String
     Dim rv As String = String.Empty
-    Dim lMemberInf = GetType(T).GetMember(lValue).firstordefault
+    ' The value's first declared name: a value with several names keeps the captions of that member.
+    Dim lMemberInf = GetType(T).GetMember(If(TypeOf lValue Is [Enum], NazovHodnoty(CType(lValue, [Enum])), CStr(lValue))).firstordefault
     Select Case My.Application.Culture.LCID
       Case 1051 ' sk-SK
         rv = CType(lMemberInf.GetCustomAttributes(GetType(DescriptionAttribute), true).firstordefault, DescriptionAttribute).Description
@@ -29,7 +30,8 @@ Public Class EnumTranslator
 
   Public Shared Function GetTranslation(lEnumType As Type, lValue As String) As String
     Dim rv As String = String.Empty
-    Dim lMemberInf = lEnumType.GetMember(lValue).firstordefault
+    ' A second name of a value reads the captions of the value's first declared member.
+    Dim lMemberInf = lEnumType.GetMember(If(lEnumType.IsEnum AndAlso [Enum].IsDefined(lEnumType, lValue), NazovHodnoty(CType([Enum].Parse(lEnumType, lValue), [Enum])), lValue)).firstordefault
     Select Case My.Application.Culture.LCID
       Case 1051 ' sk-SK
         ' A member without the attribute yields Nothing here, which then falls back to the name.

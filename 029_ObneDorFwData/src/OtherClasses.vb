@@ -304,8 +304,8 @@ Public Enum eTypOdkazu
     CallINula = ZmeskanyHovor
     VsetkyNeprecitaneMinimalizovat = All
     VsetkyNeprecitane = All
-    Upozornenie = 200
-    Parovanie = 201
+    <Global.System.ComponentModel.Browsable(False)> Upozornenie = 200
+    <Global.System.ComponentModel.Browsable(False)> Parovanie = 201
 End Enum
 
 Public Enum eTypSlova
@@ -326,7 +326,7 @@ Public Enum eTypSlova
     Normalne = Jednotné
     eJednotka = Jednotné
     Typove = PodlaTriedy
-    Genitiv = 10
+    <Global.System.ComponentModel.Browsable(False)> Genitiv = 10
     Sin = Jednotné
     Mn = Množné
     Jd = Jednotné

@@ -9,7 +9,7 @@ Public Enum eDruhPravidla
     ' The name part 036 uses for the rules of required values (validation).
     Povinnost = 1
     ' Names other files use for the kinds above, and kinds of their own.
-    NaServereBezeDB = 100
+    <Global.System.ComponentModel.Browsable(False)> NaServereBezeDB = 100
     PoUlozeni = Commit
     KontrolaDelete = Delete
     Chyba = Validačné

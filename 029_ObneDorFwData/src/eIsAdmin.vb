@@ -16,6 +16,6 @@ Public Enum eIsAdmin
     ' The operator (manager) level.
     [operator] = 50
     ' Further names other files use; each has a value of its own (none of the cases above).
-    Mozete = 1000
-    SpravcaSystemu = 1001
+    <Global.System.ComponentModel.Browsable(False)> Mozete = 1000
+    <Global.System.ComponentModel.Browsable(False)> SpravcaSystemu = 1001
 End Enum

@@ -20,11 +20,11 @@ Public Enum eOpravnenieAgendaCo
     Agenda = Čítanie
     Zaznam = Čítanie
     Moze = Zápis
-    Nemoze = 10
+    <Global.System.ComponentModel.Browsable(False)> Nemoze = 10
     Zmazat = Výmaz
     Zmena = Zápis
     Odstranenie = Výmaz
-    Vsetko = 11
+    <Global.System.ComponentModel.Browsable(False)> Vsetko = 11
     POVOL = Zápis
     Vymaz_zaznamu = Výmaz
 End Enum

@@ -25,15 +25,15 @@ Public Enum ePruhNadpis
     Zobraz = Standardny
     Zobrazit = Standardny
     ZiadnyPruh = Nezobrazovat
-    PrvyRiadok = 1000
-    Zariadenie = 1001
+    <Global.System.ComponentModel.Browsable(False)> PrvyRiadok = 1000
+    <Global.System.ComponentModel.Browsable(False)> Zariadenie = 1001
     MaNadpis = Standardny
-    Subform = 1002
+    <Global.System.ComponentModel.Browsable(False)> Subform = 1002
     ZobrazitNadpis = Standardny
-    Sekcia = 1003
+    <Global.System.ComponentModel.Browsable(False)> Sekcia = 1003
     Vzdy = Standardny
-    NastavenoVoVlastnostiRea = 1004
-    NadpisBarItem = 1005
-    VnutorneOkno = 1006
-    SeparovanyCiara = 1007
+    <Global.System.ComponentModel.Browsable(False)> NastavenoVoVlastnostiRea = 1004
+    <Global.System.ComponentModel.Browsable(False)> NadpisBarItem = 1005
+    <Global.System.ComponentModel.Browsable(False)> VnutorneOkno = 1006
+    <Global.System.ComponentModel.Browsable(False)> SeparovanyCiara = 1007
 End Enum

@@ -6,6 +6,6 @@ Public Enum eRezimAuditLogu
     Asynchronny = 1
     Davkovy = 2
     ' Names other files use: batch mode, and not writing the log (a value of its own).
-    NeZapisat = 100
+    <Global.System.ComponentModel.Browsable(False)> NeZapisat = 100
     Davkovy_Rezim = Davkovy
 End Enum

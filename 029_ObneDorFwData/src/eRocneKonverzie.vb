@@ -10,18 +10,18 @@ Public Enum eRocneKonverzie
     eInterneAUzivatelske = 2
     ' Names other files of the program use: yes (only yearly), no (only above-year), a window's default (both); the rest are runs of their own that Konverzie treats as both levels.
     Ano = LenRocne
-    Rok2020 = 3
-    PAM = 4
+    <Global.System.ComponentModel.Browsable(False)> Rok2020 = 3
+    <Global.System.ComponentModel.Browsable(False)> PAM = 4
     Nie = NadRocne
     okno = AjRocneAjNadrocne
-    Ciselniky = 5
+    <Global.System.ComponentModel.Browsable(False)> Ciselniky = 5
     RocneKonverzie = LenRocne
-    UplneZmazanieDat = 6
-    VýchodzieNastavenieFirmyEcosun = 7
-    Aktualizuj = 8
-    Nemoze = 9
+    <Global.System.ComponentModel.Browsable(False)> UplneZmazanieDat = 6
+    <Global.System.ComponentModel.Browsable(False)> VýchodzieNastavenieFirmyEcosun = 7
+    <Global.System.ComponentModel.Browsable(False)> Aktualizuj = 8
+    <Global.System.ComponentModel.Browsable(False)> Nemoze = 9
     TRUE_ = LenRocne
     FALSE_ = NadRocne
-    eRocneOdDoTriggerEuro = 10
+    <Global.System.ComponentModel.Browsable(False)> eRocneOdDoTriggerEuro = 10
     eNie = NadRocne
 End Enum

@@ -25,5 +25,5 @@ Public Enum eSposobOdoslania
     <System.ComponentModel.Description("Nový Outlook")>
     NovyOutlook = 7 'validne
     ' Further names other files use; each has a value of its own (none of the cases above).
-    OutlookPriamo = 1000
+    <Global.System.ComponentModel.Browsable(False)> OutlookPriamo = 1000
 End Enum

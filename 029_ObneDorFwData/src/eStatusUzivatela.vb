@@ -10,7 +10,7 @@ Public Enum eStatusUzivatela
     Admin = 3
     ' Further names other files use; each has a value of its own (none of the cases above).
     Externy = Externý
-    Pravnik = 1000
-    Pracovat = 1001
-    Majster = 1002
+    <Global.System.ComponentModel.Browsable(False)> Pravnik = 1000
+    <Global.System.ComponentModel.Browsable(False)> Pracovat = 1001
+    <Global.System.ComponentModel.Browsable(False)> Majster = 1002
 End Enum

@@ -42,8 +42,8 @@ Public Enum eTypUzivatel
     NastavteUzivatelskeSkupinyPrePristupKSkupinamWebuServiceClient = 64
     ' Names other files use for the members above, and user kinds of their own.
     SystemovaAdministracia = AdminSystem
-    VTZ = 1000
-    Manager = 1001
+    <Global.System.ComponentModel.Browsable(False)> VTZ = 1000
+    <Global.System.ComponentModel.Browsable(False)> Manager = 1001
     AdministratorSkupina = AdminSkupina
     Systemovy = AdminSystem
 End Enum

@@ -6,5 +6,5 @@ Public Enum eUloziskoTyp
     DB = 0
     Adresar = 1
     ' Further names other files use; each has a value of its own (none of the cases above).
-    PrilohyAdresar = 1000
+    <Global.System.ComponentModel.Browsable(False)> PrilohyAdresar = 1000
 End Enum

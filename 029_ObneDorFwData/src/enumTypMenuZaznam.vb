@@ -14,9 +14,9 @@ Public Enum enumTypMenuZaznam
     Dashboard = BI_Dash
     Report = BI_Report
     excel = BI_Excel
-    ' Further names other files use; each has a value of its own (none of the cases above).
-    ExcelPivot = 1000
-    NativePivot = 1001
-    Pivot = 1002
-    SimpleReport = 1003
+    ' Further names other files use for the same menu records (aliases, so no further record is made).
+    ExcelPivot = BI_ExcelPivot
+    NativePivot = BI_Pivot
+    Pivot = BI_Pivot
+    SimpleReport = BI_Report
 End Enum

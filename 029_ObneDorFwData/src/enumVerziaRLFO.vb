@@ -19,7 +19,7 @@ Public Enum enumVerziaRLFO
     Od2019 = VerRLFO_2020_03_30
     Od2018 = VerRLFO_2018_06_26
     ' Further names other files use; each has a value of its own (none of the cases above).
-    Version2026 = 1000
-    RLFO_2023 = 1001
-    RLFO_2021 = 1002
+    <Global.System.ComponentModel.Browsable(False)> Version2026 = 1000
+    <Global.System.ComponentModel.Browsable(False)> RLFO_2023 = 1001
+    <Global.System.ComponentModel.Browsable(False)> RLFO_2021 = 1002
 End Enum

@@ -4,15 +4,15 @@ Public Class DialogStyriMoznosti
         eDane = 1
         FinSprava = 2
         ' Names other files use for the first, second and third choice; the rest are choices of their own.
-        uzatvorene = 1000
+        <Global.System.ComponentModel.Browsable(False)> uzatvorene = 1000
         Prva = Otvorit
         Druha = eDane
         Tretia = FinSprava
         cislouno = Otvorit
         cisloDva = eDane
         cisloTri = FinSprava
-        Nepovoleny = 1001
-        Odmietnuta = 1002
+        <Global.System.ComponentModel.Browsable(False)> Nepovoleny = 1001
+        <Global.System.ComponentModel.Browsable(False)> Odmietnuta = 1002
     End Enum
 
     ''' <summary>

@@ -9,9 +9,9 @@ Public Enum eUkoncovanie
     NoSaveAndClose = 2
     NerobNic = 3
     ' Further names other files use; each has a value of its own (none of the cases above).
-    eUloz = 1000
-    ZavretUlzitZmeny = 1001
-    Zavriet = 1002
+    <Global.System.ComponentModel.Browsable(False)> eUloz = 1000
+    <Global.System.ComponentModel.Browsable(False)> ZavretUlzitZmeny = 1001
+    <Global.System.ComponentModel.Browsable(False)> Zavriet = 1002
 End Enum
 Public Enum eSaveStatus
     NotSaved = 0
@@ -31,9 +31,9 @@ Public Enum eUkoncovaciaTag
     Nic = 0
     Plus = 1
     ' Further names other files use; each has a value of its own (none of the cases above).
-    UkoncovaciaTag_1 = 1000
-    UkoncovaciaTag_2 = 1001
-    Enabled = 1002
+    <Global.System.ComponentModel.Browsable(False)> UkoncovaciaTag_1 = 1000
+    <Global.System.ComponentModel.Browsable(False)> UkoncovaciaTag_2 = 1001
+    <Global.System.ComponentModel.Browsable(False)> Enabled = 1002
 End Enum
 
 Public Enum eUlohyPodlaStavu
@@ -53,7 +53,7 @@ Public Enum enumCoRobit
     Predosly = 4
     Posledny = 5
     ' Further names other files use; each has a value of its own (none of the cases above).
-    SchvalujemObjekt = 1000
+    <Global.System.ComponentModel.Browsable(False)> SchvalujemObjekt = 1000
 End Enum
 
 Public Enum enumFunkcieOkna
@@ -63,10 +63,10 @@ Public Enum enumFunkcieOkna
     ImportSTEP = 40
     ' Names other files use for the imports above; no function (Nic, Default) has a value of its own.
     ImportStepMzdy = ImportSTEP
-    Nic = 100
+    <Global.System.ComponentModel.Browsable(False)> Nic = 100
     ImportSoMi1 = ImportSomi
     ImportDbfStepSoftware = ImportSTEP
-    [Default] = 101
+    <Global.System.ComponentModel.Browsable(False)> [Default] = 101
     decImportDataziJRS = ImportJRS
     decImportDataziSomi = ImportSomi
     decImportDataziBWSoft = ImportBWSoft
@@ -96,13 +96,13 @@ Public Enum DropType
     WindowsFileDrop = File
     OutlookMail = Outlook
     OutlookDropMielo = Outlook
-    ExcelDrop = 1000
+    <Global.System.ComponentModel.Browsable(False)> ExcelDrop = 1000
     Message = Outlook
     Ziaden = NoDrop
     ziadny = NoDrop
-    Dopyt = 1001
-    OnlyImages = 1002
-    StandardDrop = 1003
+    <Global.System.ComponentModel.Browsable(False)> Dopyt = 1001
+    <Global.System.ComponentModel.Browsable(False)> OnlyImages = 1002
+    <Global.System.ComponentModel.Browsable(False)> StandardDrop = 1003
     ExternySubor = File
 End Enum
 
@@ -160,19 +160,19 @@ Public Enum EditMod
     Zobrazenie = Prezeranie
     Duplikovat = Kopia
     citanie = Prezeranie
-    Nový = 1000
-    Pohlad = 1001
+    <Global.System.ComponentModel.Browsable(False)> Nový = 1000
+    <Global.System.ComponentModel.Browsable(False)> Pohlad = 1001
     NewObject = Novy
-    Create = 1002
+    <Global.System.ComponentModel.Browsable(False)> Create = 1002
     Change = Oprava
     Zobrazit = Prezeranie
     ZAPIS_OPRAVA = Oprava
-    Prechod = 1003
+    <Global.System.ComponentModel.Browsable(False)> Prechod = 1003
     emNovyZaznam = Novy
     EditData = Oprava
     EDM_New = Novy
-    Only_Read = 1004
-    Pridavanie = 1005
+    <Global.System.ComponentModel.Browsable(False)> Only_Read = 1004
+    <Global.System.ComponentModel.Browsable(False)> Pridavanie = 1005
     mNovyZaznam = Novy
     Editacia = Oprava
     [ReadOnly] = Prezeranie
@@ -182,107 +182,107 @@ Public Enum EditMod
     eNewMod = Novy
     NoveRiadky = Novy
     ZmenaZaznamu = Oprava
-    Storno = 1006
+    <Global.System.ComponentModel.Browsable(False)> Storno = 1006
     Vytvorit = Novy
     ModEdit = Oprava
-    Normal = 1007
+    <Global.System.ComponentModel.Browsable(False)> Normal = 1007
     Delete = Vymaz
     ViewData = Prezeranie
     NewSingleNoCommit = Novy
-    Vizual = 1008
-    None = 1009
+    <Global.System.ComponentModel.Browsable(False)> Vizual = 1008
+    <Global.System.ComponentModel.Browsable(False)> None = 1009
     ZobrazitDokladVe = Prezeranie
     emDetail = Prezeranie
     NovyCopy = Kopia
     pridavaNovy = Novy
     emEditObject = Oprava
     IdemNovy = Novy
-    Schvalovanie = 1010
+    <Global.System.ComponentModel.Browsable(False)> Schvalovanie = 1010
     yes_new = Novy
-    Zaznam = 1011
+    <Global.System.ComponentModel.Browsable(False)> Zaznam = 1011
     EmEditovanieDetail = Prezeranie
     Adding = Novy
-    pridaj = 1012
+    <Global.System.ComponentModel.Browsable(False)> pridaj = 1012
     emKopia = Kopia
-    Clone = 1013
+    <Global.System.ComponentModel.Browsable(False)> Clone = 1013
     EditObject = Oprava
     Modify = Oprava
     AddNew = Novy
     Kopirovat = Kopia
     NieEditDetail = Prezeranie
     EditDetailMod = Prezeranie
-    Modi = 1014
+    <Global.System.ComponentModel.Browsable(False)> Modi = 1014
     Nova = Novy
     editNovy = Novy
     EditovanyZaznam = Oprava
-    PridavanieRekordu = 1015
+    <Global.System.ComponentModel.Browsable(False)> PridavanieRekordu = 1015
     NovyZaznamDoSkupiny = Novy
-    Existujuci = 1016
+    <Global.System.ComponentModel.Browsable(False)> Existujuci = 1016
     Modif = Oprava
     ZobrazeniaGrid = Prezeranie
     Novy_zaznam = Novy
     UpdateObject = Oprava
     Added = Novy
-    Equals = 1017
+    <Global.System.ComponentModel.Browsable(False)> Equals = 1017
     eModNovy = Novy
     eModKopia = Kopia
     EditPolozka = Oprava
-    ZaklPolozka = 1018
-    Pozerat = 1019
+    <Global.System.ComponentModel.Browsable(False)> ZaklPolozka = 1018
+    <Global.System.ComponentModel.Browsable(False)> Pozerat = 1019
     VlozKopiu = Kopia
     KopiaObjektu = Kopia
-    PovolenyLen = 1020
-    Klon = 1021
-    Vizualizacia = 1022
-    Rozpracovany = 1023
+    <Global.System.ComponentModel.Browsable(False)> PovolenyLen = 1020
+    <Global.System.ComponentModel.Browsable(False)> Klon = 1021
+    <Global.System.ComponentModel.Browsable(False)> Vizualizacia = 1022
+    <Global.System.ComponentModel.Browsable(False)> Rozpracovany = 1023
     oInsert = Novy
     EditEnabledUse = Oprava
     EditModNew = Novy
     EditSingleNoCommit = Oprava
-    eDis = 1024
-    Query = 1025
+    <Global.System.ComponentModel.Browsable(False)> eDis = 1024
+    <Global.System.ComponentModel.Browsable(False)> Query = 1025
     EditovatDokladVe = Oprava
     OpravitDoklad = Oprava
     NovyDokladZKopie = Kopia
     Opravovat = Oprava
     EditNewObject = Novy
-    Pridavaj = 1026
-    Koreguj = 1027
+    <Global.System.ComponentModel.Browsable(False)> Pridavaj = 1026
+    <Global.System.ComponentModel.Browsable(False)> Koreguj = 1027
     EcZobrazit = Prezeranie
     ModNew = Novy
-    ModDuplicate = 1028
+    <Global.System.ComponentModel.Browsable(False)> ModDuplicate = 1028
     REDIT = Oprava
     NewData = Novy
     cNovy = Novy
-    Read = 1029
+    <Global.System.ComponentModel.Browsable(False)> Read = 1029
     emNewObject = Novy
     NewObjekt = Novy
     EditObjekt = Oprava
     NewDefault = Novy
     NewStart = Novy
     EditStart = Oprava
-    HladamOpakovane = 1030
-    Aktualizacia = 1031
-    Pouzivatel = 1032
+    <Global.System.ComponentModel.Browsable(False)> HladamOpakovane = 1030
+    <Global.System.ComponentModel.Browsable(False)> Aktualizacia = 1031
+    <Global.System.ComponentModel.Browsable(False)> Pouzivatel = 1032
     PrezobrazenieHistorie = Prezeranie
     NovyEdit = Novy
-    Mazanie = 1033
-    Vkladanie = 1034
+    <Global.System.ComponentModel.Browsable(False)> Mazanie = 1033
+    <Global.System.ComponentModel.Browsable(False)> Vkladanie = 1034
     eAddNew = Novy
     eEditParovyList = Oprava
     EditMod_1_Edit = Oprava
     EditMod = Oprava
     VytvaratNovyDetailAleboZvolHlavny = Novy
     VytvaratNovyDetailIneVymazHlavny = Vymaz
-    emApply = 1035
+    <Global.System.ComponentModel.Browsable(False)> emApply = 1035
     EditPrecitane = Prezeranie
     emEditovat = Oprava
     InsertMod = Novy
     EmUpravy = Oprava
     mOpravaZaznamu = Oprava
     LenPrehliadanie = Prezeranie
-    Parameter = 1036
-    EM_Read = 1037
+    <Global.System.ComponentModel.Browsable(False)> Parameter = 1036
+    <Global.System.ComponentModel.Browsable(False)> EM_Read = 1037
     eView = Prezeranie
     eNovyCopy = Kopia
     eZmena = Oprava
@@ -293,77 +293,77 @@ Public Enum EditMod
     UpravaZaznamu = Oprava
     NovyZaznamBezParametra = Novy
     NewRec = Novy
-    Beh = 1038
-    Startup = 1039
+    <Global.System.ComponentModel.Browsable(False)> Beh = 1038
+    <Global.System.ComponentModel.Browsable(False)> Startup = 1039
     lENMNovy = Novy
     lENMvymazat = Vymaz
     oprav = Oprava
-    Link = 1040
+    <Global.System.ComponentModel.Browsable(False)> Link = 1040
     KopirovatZaznam = Kopia
     ZobrazenieData = Prezeranie
-    NastaveniaVzhladufiltra = 1041
+    <Global.System.ComponentModel.Browsable(False)> NastaveniaVzhladufiltra = 1041
     InsertBuffer = Novy
     EditDatabaze = Oprava
     EDM_Change = Oprava
-    AllOnlyRead = 1042
+    <Global.System.ComponentModel.Browsable(False)> AllOnlyRead = 1042
     emOprava = Oprava
     InplaceEdit = Oprava
     WithEditForm = Oprava
     REGEDIT = Oprava
     OpravitZaznam = Oprava
-    Search = 1043
+    <Global.System.ComponentModel.Browsable(False)> Search = 1043
     EditovanieRekordu = Oprava
     EditDetail = Prezeranie
     ViewDetail = Prezeranie
-    DisplayMod = 1044
-    PridajHodnotyXpo = 1045
+    <Global.System.ComponentModel.Browsable(False)> DisplayMod = 1044
+    <Global.System.ComponentModel.Browsable(False)> PridajHodnotyXpo = 1045
     eEditEdit = Oprava
-    Populated = 1046
-    vPridavany = 1047
+    <Global.System.ComponentModel.Browsable(False)> Populated = 1046
+    <Global.System.ComponentModel.Browsable(False)> vPridavany = 1047
     NoveZaznamy = Novy
     pNovy = Novy
     New_Empty = Novy
     CreateNew = Novy
-    Standard = 1048
+    <Global.System.ComponentModel.Browsable(False)> Standard = 1048
     EM_Novy = Novy
-    ManyToMany = 1049
+    <Global.System.ComponentModel.Browsable(False)> ManyToMany = 1049
     oNewNotContinueForm = Novy
-    pridavam = 1050
+    <Global.System.ComponentModel.Browsable(False)> pridavam = 1050
     TlacitkoNovy = Novy
     Newly = Novy
     ModProNovy = Novy
-    enExistingObject = 1051
+    <Global.System.ComponentModel.Browsable(False)> enExistingObject = 1051
     enNewObject = Novy
     eCopy = Kopia
     emNovyText = Novy
     ZobrazitNovy = Novy
     ZobrazitOpravu = Prezeranie
     eEMZmena = Oprava
-    PrototypovanieDo = 1052
+    <Global.System.ComponentModel.Browsable(False)> PrototypovanieDo = 1052
     ADD_VIEW = Novy
     modInsert = Novy
-    DalsiaPolozka = 1053
+    <Global.System.ComponentModel.Browsable(False)> DalsiaPolozka = 1053
     EditNovyCopy = Kopia
-    eTlac = 1054
-    NoInicialized = 1055
+    <Global.System.ComponentModel.Browsable(False)> eTlac = 1054
+    <Global.System.ComponentModel.Browsable(False)> NoInicialized = 1055
     Prehliada = Prezeranie
     NewObj = Novy
     EditovatExistujuci = Oprava
     OpravaZaznamu = Oprava
-    ProtokolZD = 1056
+    <Global.System.ComponentModel.Browsable(False)> ProtokolZD = 1056
     Nova_na_zaklade = Novy
-    [Select] = 1057
-    Print = 1058
+    <Global.System.ComponentModel.Browsable(False)> [Select] = 1057
+    <Global.System.ComponentModel.Browsable(False)> Print = 1058
     AppendNew = Novy
     EditControlsMinimal = Oprava
-    FDovnitr = 1059
+    <Global.System.ComponentModel.Browsable(False)> FDovnitr = 1059
     Angazmanovy = Novy
-    ImportFENREVEL = 1060
+    <Global.System.ComponentModel.Browsable(False)> ImportFENREVEL = 1060
     AddEditRead = Novy
     edNovy = Novy
     NovyModalnyZaznam = Novy
-    ModNormalVNovom = 1061
-    ExistujuciObjekt = 1062
+    <Global.System.ComponentModel.Browsable(False)> ModNormalVNovom = 1061
+    <Global.System.ComponentModel.Browsable(False)> ExistujuciObjekt = 1062
     cemNovy = Novy
     OnlyForView = Prezeranie
     EditOld = Oprava
@@ -372,14 +372,14 @@ Public Enum EditMod
     edit_ = Oprava
     insert_ = Novy
     eAdd = Novy
-    Tlac = 1063
+    <Global.System.ComponentModel.Browsable(False)> Tlac = 1063
     eEditZaznamu = Oprava
     emUpravit = Oprava
-    Internal = 1064
+    <Global.System.ComponentModel.Browsable(False)> Internal = 1064
     ZmenaObjektu = Oprava
     NoveZalozenie = Novy
     Opravovanie = Oprava
-    DialogOnly = 1065
+    <Global.System.ComponentModel.Browsable(False)> DialogOnly = 1065
     EditOnly = Oprava
     AddOnly = Novy
     AddOrEdit = Novy
@@ -390,26 +390,26 @@ Public Enum EditMod
     editmodSystemovy = Oprava
     EditPol2 = Oprava
     EditovatExistujuciObjekt = Oprava
-    Reading = 1066
+    <Global.System.ComponentModel.Browsable(False)> Reading = 1066
     CopyMod = Kopia
     UpdateMod = Oprava
     emUprava = Oprava
-    emPrevzaty = 1067
+    <Global.System.ComponentModel.Browsable(False)> emPrevzaty = 1067
     eModUpravit = Oprava
     CopyNew = Kopia
     EcNovy = Novy
     EcKopirovatNovy = Kopia
     EcZmena = Oprava
     ModView = Prezeranie
-    Append = 1068
+    <Global.System.ComponentModel.Browsable(False)> Append = 1068
     InternalEditACopyObjects = Kopia
-    INI = 1069
+    <Global.System.ComponentModel.Browsable(False)> INI = 1069
     CHILD_EDIT = Oprava
     EM_NewObject = Novy
     CopyData = Kopia
-    eRead = 1070
+    <Global.System.ComponentModel.Browsable(False)> eRead = 1070
     Opravovaju_vypnuty = Oprava
-    Modal = 1071
+    <Global.System.ComponentModel.Browsable(False)> Modal = 1071
     OtvorRezimPrezerania = Prezeranie
     OtvorRezimUpravy = Oprava
     edmInsert = Novy
@@ -424,20 +424,20 @@ Public Enum EditMod
     emNova = Novy
     prezerat = Prezeranie
     InsertM = Novy
-    emLubovolny = 1072
+    <Global.System.ComponentModel.Browsable(False)> emLubovolny = 1072
     Edit_Insert = Novy
     enNovy = Novy
     enZobrazeni = Prezeranie
     emNewRecord = Novy
     New_CreateDoc = Novy
-    Dopyt = 1073
-    NULS = 1074
+    <Global.System.ComponentModel.Browsable(False)> Dopyt = 1073
+    <Global.System.ComponentModel.Browsable(False)> NULS = 1074
     cIBA_Prezeraj = Prezeranie
     MasterDetail = Prezeranie
     vytvaranie_noveho = Novy
-    emLock = 1075
+    <Global.System.ComponentModel.Browsable(False)> emLock = 1075
     emEditNovy = Novy
-    TlacPodlaAnalyzySql = 1076
+    <Global.System.ComponentModel.Browsable(False)> TlacPodlaAnalyzySql = 1076
     POR_NEW = Novy
 End Enum
 
@@ -495,7 +495,7 @@ Public Enum eTypOperacie
     Editácia = 2
     Výmaz = 3
     ' Further names other files use; each has a value of its own (none of the cases above).
-    Vymazavanie = 1000
+    <Global.System.ComponentModel.Browsable(False)> Vymazavanie = 1000
 End Enum
 
 
@@ -566,12 +566,12 @@ Public Enum eAkeZaznamyGridu
     OznaceneZaznamyOznacovacimStlpcomX = SpolocnaZnackaX
     OznaceneZaznamyOznacovacimStlpcomV = OznaceneZaznamy
     OznaceneRiadky = OznaceneZaznamy
-    AkeZaznamyGridu = 1000
+    <Global.System.ComponentModel.Browsable(False)> AkeZaznamyGridu = 1000
     SelectovaneRiadky = OznaceneZaznamy
     Nedefinovane = Ziadne
     Ziaden = Ziadne
-    PracovnyPomer = 1001
-    akeXZaznamov = 1002
+    <Global.System.ComponentModel.Browsable(False)> PracovnyPomer = 1001
+    <Global.System.ComponentModel.Browsable(False)> akeXZaznamov = 1002
     Sfokusovane_oznacene = AktualnyZaznam
     Vlastne_oznacene = OznaceneZaznamy
     Selected = OznaceneZaznamy
@@ -584,28 +584,28 @@ Public Enum eAkeZaznamyGridu
     Vsek = Vsetky
     VybraneObjekty = OznaceneZaznamy
     VybraneZaznamyGridu = OznaceneZaznamy
-    ZatvoreneVypnuteGrupovanie = 1003
+    <Global.System.ComponentModel.Browsable(False)> ZatvoreneVypnuteGrupovanie = 1003
     Empty = Ziadne
-    Samostatny_list = 1004
+    <Global.System.ComponentModel.Browsable(False)> Samostatny_list = 1004
     VsetkyUloh = Vsetky
     VsetkyVynechanePriznakom = Vsetky
-    cePodpis = 1005
-    file = 1006
-    Tyzden = 1007
-    Faktura = 1008
-    Zakladne = 1009
+    <Global.System.ComponentModel.Browsable(False)> cePodpis = 1005
+    <Global.System.ComponentModel.Browsable(False)> file = 1006
+    <Global.System.ComponentModel.Browsable(False)> Tyzden = 1007
+    <Global.System.ComponentModel.Browsable(False)> Faktura = 1008
+    <Global.System.ComponentModel.Browsable(False)> Zakladne = 1009
     VsetkyOkremTlacak = Vsetky
-    _StandardneZaznamy = 1010
-    eLenZaskrtnute = 1011
-    eVybrate = 1012
-    PopPoVyber = 1013
-    KlucPrihlasenyToSubBez_ = 1014
-    Uctovanie = 1015
-    KlasifikacnyZaznam = 1016
+    <Global.System.ComponentModel.Browsable(False)> _StandardneZaznamy = 1010
+    <Global.System.ComponentModel.Browsable(False)> eLenZaskrtnute = 1011
+    <Global.System.ComponentModel.Browsable(False)> eVybrate = 1012
+    <Global.System.ComponentModel.Browsable(False)> PopPoVyber = 1013
+    <Global.System.ComponentModel.Browsable(False)> KlucPrihlasenyToSubBez_ = 1014
+    <Global.System.ComponentModel.Browsable(False)> Uctovanie = 1015
+    <Global.System.ComponentModel.Browsable(False)> KlasifikacnyZaznam = 1016
     Nevybrany = OznaceneZaznamy
-    ocitane = 1017
+    <Global.System.ComponentModel.Browsable(False)> ocitane = 1017
     odfiltrovane = Vsetky
-    sucetSuma = 1018
+    <Global.System.ComponentModel.Browsable(False)> sucetSuma = 1018
     oznaceneUzivatelom = OznaceneZaznamy
     OznaceneVGride = OznaceneZaznamy
     All = Vsetky
@@ -613,53 +613,53 @@ Public Enum eAkeZaznamyGridu
     Ziadne19 = Ziadne
     ZaznamyOznacene = OznaceneZaznamy
     ZaznamyVsetky = Vsetky
-    ZaznamyZaSparovanieMemo = 1019
-    aZoznamVybrate = 1020
+    <Global.System.ComponentModel.Browsable(False)> ZaznamyZaSparovanieMemo = 1019
+    <Global.System.ComponentModel.Browsable(False)> aZoznamVybrate = 1020
     aIdeOznaceneX = SpolocnaZnackaX
     aIdeOznaceneOsobneUserom = OznaceneZaznamy
-    VstupMAMI = 1021
+    <Global.System.ComponentModel.Browsable(False)> VstupMAMI = 1021
     A_Oznacene = OznaceneZaznamy
-    JedenZaznam = 1022
+    <Global.System.ComponentModel.Browsable(False)> JedenZaznam = 1022
     focusRow = AktualnyZaznam
-    UkazZakaznikaKartu = 1023
-    Objednavka = 1024
-    agTlacVybrzaznamy = 1025
+    <Global.System.ComponentModel.Browsable(False)> UkazZakaznikaKartu = 1023
+    <Global.System.ComponentModel.Browsable(False)> Objednavka = 1024
+    <Global.System.ComponentModel.Browsable(False)> agTlacVybrzaznamy = 1025
     Aktualny = AktualnyZaznam
-    len_zvolene_kurzorom = 1026
+    <Global.System.ComponentModel.Browsable(False)> len_zvolene_kurzorom = 1026
     iba_oznacene = OznaceneZaznamy
-    iba_moje = 1027
+    <Global.System.ComponentModel.Browsable(False)> iba_moje = 1027
     eZOznacene = OznaceneZaznamy
     eVsetky = Vsetky
     eZOznaceneVkou = OznaceneZaznamy
-    SestavLikvidacnyList = 1028
+    <Global.System.ComponentModel.Browsable(False)> SestavLikvidacnyList = 1028
     VsetkyBezOpakovani = Vsetky
-    DlgtTypTlace = 1029
-    ObjektyZoznamu = 1030
-    Ake_se_Zaškrtnuté = 1031
+    <Global.System.ComponentModel.Browsable(False)> DlgtTypTlace = 1029
+    <Global.System.ComponentModel.Browsable(False)> ObjektyZoznamu = 1030
+    <Global.System.ComponentModel.Browsable(False)> Ake_se_Zaškrtnuté = 1031
     Ake_sú_vyfiltrované = Vsetky
     VybraneZaznamy = OznaceneZaznamy
-    EditDetailZaznam = 1032
+    <Global.System.ComponentModel.Browsable(False)> EditDetailZaznam = 1032
     VybranaSkupinaZaznamov = OznaceneZaznamy
-    AkeMnozstvoObjednane = 1033
+    <Global.System.ComponentModel.Browsable(False)> AkeMnozstvoObjednane = 1033
     VybratVyfiltrovanie = Vsetky
     VybratVyfiltrovanie_Aj_Vybrane = Vsetky
     SoVybranimVTlaciSubore_id = OznaceneZaznamy
     IbaVyfiltrovaneZaznamy = Vsetky
     ako_vybrane = OznaceneZaznamy
     ako_aktualny_zaznam = AktualnyZaznam
-    ako_filter = 1034
+    <Global.System.ComponentModel.Browsable(False)> ako_filter = 1034
     ako_vsetky = Vsetky
-    Manualne = 1035
-    FilteredTovary = 1036
+    <Global.System.ComponentModel.Browsable(False)> Manualne = 1035
+    <Global.System.ComponentModel.Browsable(False)> FilteredTovary = 1036
     VsetkyGrid = Vsetky
     VybraneARozkliknute = OznaceneZaznamy
-    Sumar = 1037
-    Tie = 1038
-    VybratOznac = 1039
+    <Global.System.ComponentModel.Browsable(False)> Sumar = 1037
+    <Global.System.ComponentModel.Browsable(False)> Tie = 1038
+    <Global.System.ComponentModel.Browsable(False)> VybratOznac = 1039
     VybratVsetko = Vsetky
     OznacVsetko = Vsetky
-    OznacVybrat = 1040
-    ZoznamVynechat = 1041
+    <Global.System.ComponentModel.Browsable(False)> OznacVybrat = 1040
+    <Global.System.ComponentModel.Browsable(False)> ZoznamVynechat = 1041
     poslednaVybranaKolekciaZaznamovSelneRix = SpolocnaZnackaX
 End Enum
 
@@ -679,7 +679,7 @@ Public Enum OnOffTlac
     NoVisible
     Visible
     ' Further names other files use; each has a value of its own (none of the cases above).
-    WaitingOnOn = 1000
+    <Global.System.ComponentModel.Browsable(False)> WaitingOnOn = 1000
     EnOff = Disabled
     Zapnute = Enabled
     Vypnute = Disabled
@@ -700,13 +700,13 @@ Public Enum OdpovedPredSaved
     Zrus = VratFalse
     OK = Pokracuj
     Yes = Pokracuj
-    NeukladaťPoukH = 1000
+    <Global.System.ComponentModel.Browsable(False)> NeukladaťPoukH = 1000
     Zrusit = VratFalse
     OdvolajNastavenia = VratFalse
     Pokracovat = Pokracuj
     ONo_cancel = VratFalse
     OYes_continue = Pokracuj
-    UložPoukAkNjeChyba = 1001
+    <Global.System.ComponentModel.Browsable(False)> UložPoukAkNjeChyba = 1001
     Dalej = Pokracuj
     Vyrieseny = Pokracuj
     Nezapisat = VratFalse
@@ -731,37 +731,37 @@ Public Enum eFormRezim
     Relacia1_N = 1
     RelaciaM_N
     ' Names other files use: not set, choosing (1:N, M:N, plain); the rest (view, edit, new, normal) are modes of their own.
-    Browse = 1000
-    Novy = 1001
+    <Global.System.ComponentModel.Browsable(False)> Browse = 1000
+    <Global.System.ComponentModel.Browsable(False)> Novy = 1001
     VyberCisleniky_1N = Relacia1_N
     VyberCisleniky_MN = RelaciaM_N
-    Insert = 1002
-    Edit = 1003
-    Prehliadanie = 1004
+    <Global.System.ComponentModel.Browsable(False)> Insert = 1002
+    <Global.System.ComponentModel.Browsable(False)> Edit = 1003
+    <Global.System.ComponentModel.Browsable(False)> Prehliadanie = 1004
     VyberPolozky = Vyber
-    Zobrazenie = 1005
+    <Global.System.ComponentModel.Browsable(False)> Zobrazenie = 1005
     Vyberovy = Vyber
-    Prezeranie = 1006
-    Normal = 1007
+    <Global.System.ComponentModel.Browsable(False)> Prezeranie = 1006
+    <Global.System.ComponentModel.Browsable(False)> Normal = 1007
     BezRezimu = Nedefinovany
-    Adding = 1008
-    SeznamZaznamu = 1009
+    <Global.System.ComponentModel.Browsable(False)> Adding = 1008
+    <Global.System.ComponentModel.Browsable(False)> SeznamZaznamu = 1009
     ZobrazenieVyberu = Vyber
-    [readonly] = 1010
+    <Global.System.ComponentModel.Browsable(False)> [readonly] = 1010
     Undefined = Nedefinovany
-    PREHLIADKA = 1011
+    <Global.System.ComponentModel.Browsable(False)> PREHLIADKA = 1011
     VyberCisleniky = Vyber
-    NovyZaznam = 1012
+    <Global.System.ComponentModel.Browsable(False)> NovyZaznam = 1012
     [Select] = Vyber
-    Browser = 1013
+    <Global.System.ComponentModel.Browsable(False)> Browser = 1013
     Katalogovat = Vyber
     REZIM_NORMAL = RelaciaM_N
-    Zobrazit = 1014
-    zobrazit_zaznam = 1015
-    DisplayOnly = 1016
+    <Global.System.ComponentModel.Browsable(False)> Zobrazit = 1014
+    <Global.System.ComponentModel.Browsable(False)> zobrazit_zaznam = 1015
+    <Global.System.ComponentModel.Browsable(False)> DisplayOnly = 1016
     Multiselect = Vyber
     RezimVyber = Vyber
-    RE_EDITTABULKA = 1017
+    <Global.System.ComponentModel.Browsable(False)> RE_EDITTABULKA = 1017
 End Enum
 ''' <summary>
 ''' The members after Nedefinovany count up from it: Parent 0, Vyber 1, ChildPanel 2, ChildEdit 3,
@@ -954,12 +954,12 @@ Public Enum LauncherType
     ''' </summary>
     Other
     ' Further names other files use; each has a value of its own (none of the cases above).
-    AppWin = 1000
-    Rozpis = 1001
-    Schodzka = 1002
-    Reporty = 1003
-    RPZobraz = 1004
-    Objednavky = 1005
+    <Global.System.ComponentModel.Browsable(False)> AppWin = 1000
+    <Global.System.ComponentModel.Browsable(False)> Rozpis = 1001
+    <Global.System.ComponentModel.Browsable(False)> Schodzka = 1002
+    <Global.System.ComponentModel.Browsable(False)> Reporty = 1003
+    <Global.System.ComponentModel.Browsable(False)> RPZobraz = 1004
+    <Global.System.ComponentModel.Browsable(False)> Objednavky = 1005
 End Enum
 
 Public Enum eRocnaSposob
@@ -968,22 +968,22 @@ Public Enum eRocnaSposob
     NasledujuciRok = 2
     ReverznaRocna = 3
     ' Further names other files use; each has a value of its own (none of the cases above).
-    InicializaciaRoka = 1000
+    <Global.System.ComponentModel.Browsable(False)> InicializaciaRoka = 1000
     Jednoduchy_prechod_do_noveho_roka = NasledujuciRok
     Reverzna = ReverznaRocna
-    Nie = 1001
-    Aktualizacia = 1002
-    Inicializacia = 1003
-    Nic = 1004
-    LabelControlPuvodnychSposob = 1005
-    AktualizaciaRokData = 1006
-    pRocna = 1007
-    PrepocetRoka = 1008
-    ZatvaranieRoka = 1009
-    Naozaj = 1010
-    AkoFENREVEL = 1011
-    AkoPU = 1012
-    AkoJU = 1013
+    <Global.System.ComponentModel.Browsable(False)> Nie = 1001
+    <Global.System.ComponentModel.Browsable(False)> Aktualizacia = 1002
+    <Global.System.ComponentModel.Browsable(False)> Inicializacia = 1003
+    <Global.System.ComponentModel.Browsable(False)> Nic = 1004
+    <Global.System.ComponentModel.Browsable(False)> LabelControlPuvodnychSposob = 1005
+    <Global.System.ComponentModel.Browsable(False)> AktualizaciaRokData = 1006
+    <Global.System.ComponentModel.Browsable(False)> pRocna = 1007
+    <Global.System.ComponentModel.Browsable(False)> PrepocetRoka = 1008
+    <Global.System.ComponentModel.Browsable(False)> ZatvaranieRoka = 1009
+    <Global.System.ComponentModel.Browsable(False)> Naozaj = 1010
+    <Global.System.ComponentModel.Browsable(False)> AkoFENREVEL = 1011
+    <Global.System.ComponentModel.Browsable(False)> AkoPU = 1012
+    <Global.System.ComponentModel.Browsable(False)> AkoJU = 1013
 End Enum
 
 ''' <summary>
@@ -995,8 +995,8 @@ Public Enum DisabledUiControls
     None = 0
     Address = 1
     ' Further names other files use; each has a value of its own (none of the cases above).
-    DisabledCiastkovyAdresaDorucenia = 1000
-    Polozky = 1001
+    <Global.System.ComponentModel.Browsable(False)> DisabledCiastkovyAdresaDorucenia = 1000
+    <Global.System.ComponentModel.Browsable(False)> Polozky = 1001
 End Enum
 
 Public Enum eIDTlacitka
@@ -1005,29 +1005,29 @@ Public Enum eIDTlacitka
     DajNazovExportFile = 2
     ExportNFiles = 3
     ' Further names other files use; each has a value of its own (none of the cases above).
-    PDF = 1000
-    Tlacit = 1001
-    Tlac = 1002
-    MasterTabulkaFormPlusAdresa = 1003
-    TlacNahlad = 1004
-    eZmazat = 1005
-    UlozDoPrilohy = 1006
-    _BtnTlacitPoc = 1007
-    Save = 1008
-    Export = 1009
-    Oblast = 1010
-    rb_RozvrhOdstavok = 1011
-    PrintBtn3 = 1012
-    Stlac = 1013
-    subNahladovy = 1014
-    VyberTlacZGridu = 1015
-    ePZobraz = 1016
-    cmdExcel = 1017
-    EditExport = 1018
-    TlacPr_Naspat = 1019
-    Tlacitko_Navrh = 1020
-    ID_VYTVOR = 1021
-    TlacitkoTlacitZostavy = 1022
+    <Global.System.ComponentModel.Browsable(False)> PDF = 1000
+    <Global.System.ComponentModel.Browsable(False)> Tlacit = 1001
+    <Global.System.ComponentModel.Browsable(False)> Tlac = 1002
+    <Global.System.ComponentModel.Browsable(False)> MasterTabulkaFormPlusAdresa = 1003
+    <Global.System.ComponentModel.Browsable(False)> TlacNahlad = 1004
+    <Global.System.ComponentModel.Browsable(False)> eZmazat = 1005
+    <Global.System.ComponentModel.Browsable(False)> UlozDoPrilohy = 1006
+    <Global.System.ComponentModel.Browsable(False)> _BtnTlacitPoc = 1007
+    <Global.System.ComponentModel.Browsable(False)> Save = 1008
+    <Global.System.ComponentModel.Browsable(False)> Export = 1009
+    <Global.System.ComponentModel.Browsable(False)> Oblast = 1010
+    <Global.System.ComponentModel.Browsable(False)> rb_RozvrhOdstavok = 1011
+    <Global.System.ComponentModel.Browsable(False)> PrintBtn3 = 1012
+    <Global.System.ComponentModel.Browsable(False)> Stlac = 1013
+    <Global.System.ComponentModel.Browsable(False)> subNahladovy = 1014
+    <Global.System.ComponentModel.Browsable(False)> VyberTlacZGridu = 1015
+    <Global.System.ComponentModel.Browsable(False)> ePZobraz = 1016
+    <Global.System.ComponentModel.Browsable(False)> cmdExcel = 1017
+    <Global.System.ComponentModel.Browsable(False)> EditExport = 1018
+    <Global.System.ComponentModel.Browsable(False)> TlacPr_Naspat = 1019
+    <Global.System.ComponentModel.Browsable(False)> Tlacitko_Navrh = 1020
+    <Global.System.ComponentModel.Browsable(False)> ID_VYTVOR = 1021
+    <Global.System.ComponentModel.Browsable(False)> TlacitkoTlacitZostavy = 1022
 End Enum
 
 ''' <summary>
@@ -1042,27 +1042,27 @@ Public Enum eTypSpracovania
     Dashboard
     File
     ' Further names other files use; each has a value of its own (none of the cases above).
-    KazdyDeklTovarOsobitneSkladoveDoklady = 1000
-    Pravidelny = 1001
-    Export = 1002
-    KartyExp = 1003
-    Minimalizovany = 1004
-    ObjImp = 1005
-    Organizacie = 1006
-    StavyObjExp = 1007
-    AllToys = 1008
-    SkladoveKarty = 1009
-    XMLExport_C_CarVipmart = 1010
-    T_elektronika = 1011
-    PodlaSluzby = 1012
-    spracovaniaFeed = 1013
-    TU_spracujStavyObjednavok = 1014
-    Generator = 1015
-    CenovePonukyExp = 1016
-    ObjektyExp = 1017
-    XML_CSV = 1018
-    BezSpracovania = 1019
-    Obce = 1020
+    <Global.System.ComponentModel.Browsable(False)> KazdyDeklTovarOsobitneSkladoveDoklady = 1000
+    <Global.System.ComponentModel.Browsable(False)> Pravidelny = 1001
+    <Global.System.ComponentModel.Browsable(False)> Export = 1002
+    <Global.System.ComponentModel.Browsable(False)> KartyExp = 1003
+    <Global.System.ComponentModel.Browsable(False)> Minimalizovany = 1004
+    <Global.System.ComponentModel.Browsable(False)> ObjImp = 1005
+    <Global.System.ComponentModel.Browsable(False)> Organizacie = 1006
+    <Global.System.ComponentModel.Browsable(False)> StavyObjExp = 1007
+    <Global.System.ComponentModel.Browsable(False)> AllToys = 1008
+    <Global.System.ComponentModel.Browsable(False)> SkladoveKarty = 1009
+    <Global.System.ComponentModel.Browsable(False)> XMLExport_C_CarVipmart = 1010
+    <Global.System.ComponentModel.Browsable(False)> T_elektronika = 1011
+    <Global.System.ComponentModel.Browsable(False)> PodlaSluzby = 1012
+    <Global.System.ComponentModel.Browsable(False)> spracovaniaFeed = 1013
+    <Global.System.ComponentModel.Browsable(False)> TU_spracujStavyObjednavok = 1014
+    <Global.System.ComponentModel.Browsable(False)> Generator = 1015
+    <Global.System.ComponentModel.Browsable(False)> CenovePonukyExp = 1016
+    <Global.System.ComponentModel.Browsable(False)> ObjektyExp = 1017
+    <Global.System.ComponentModel.Browsable(False)> XML_CSV = 1018
+    <Global.System.ComponentModel.Browsable(False)> BezSpracovania = 1019
+    <Global.System.ComponentModel.Browsable(False)> Obce = 1020
 End Enum
 
 Public Enum eBiExcelFunkcia
@@ -1072,21 +1072,21 @@ Public Enum eBiExcelFunkcia
     ResetToDefault = 9
     Parametre = 20
     ' Further names other files use; each has a value of its own (none of the cases above).
-    DefaultPodlaVlastDef = 1000
-    AktualizujBezPrehladu = 1001
-    OtvorVExceli = 1002
-    OtvorPreParametre = 1003
-    NewClick = 1004
-    UpdateKontingencnaOFF = 1005
-    BageziaSimple01 = 1006
-    NastaveniaDB = 1007
-    OpenKT = 1008
-    ExcelOdpovedne = 1009
-    OtvorExcel = 1010
-    VytvorExcel = 1011
-    Kratke_Tabulky = 1012
-    Obnovit_Data = 1013
-    Excel_Default = 1014
+    <Global.System.ComponentModel.Browsable(False)> DefaultPodlaVlastDef = 1000
+    <Global.System.ComponentModel.Browsable(False)> AktualizujBezPrehladu = 1001
+    <Global.System.ComponentModel.Browsable(False)> OtvorVExceli = 1002
+    <Global.System.ComponentModel.Browsable(False)> OtvorPreParametre = 1003
+    <Global.System.ComponentModel.Browsable(False)> NewClick = 1004
+    <Global.System.ComponentModel.Browsable(False)> UpdateKontingencnaOFF = 1005
+    <Global.System.ComponentModel.Browsable(False)> BageziaSimple01 = 1006
+    <Global.System.ComponentModel.Browsable(False)> NastaveniaDB = 1007
+    <Global.System.ComponentModel.Browsable(False)> OpenKT = 1008
+    <Global.System.ComponentModel.Browsable(False)> ExcelOdpovedne = 1009
+    <Global.System.ComponentModel.Browsable(False)> OtvorExcel = 1010
+    <Global.System.ComponentModel.Browsable(False)> VytvorExcel = 1011
+    <Global.System.ComponentModel.Browsable(False)> Kratke_Tabulky = 1012
+    <Global.System.ComponentModel.Browsable(False)> Obnovit_Data = 1013
+    <Global.System.ComponentModel.Browsable(False)> Excel_Default = 1014
 End Enum
 
 Public Enum eTypTlaceCo
@@ -1117,8 +1117,8 @@ Public Enum Moznosti
     Predvolene = 0
     Zobrazit = 1
     ' Further names other files use; each has a value of its own (none of the cases above).
-    Split = 1000
-    Contains = 1001
+    <Global.System.ComponentModel.Browsable(False)> Split = 1000
+    <Global.System.ComponentModel.Browsable(False)> Contains = 1001
 End Enum
 
 ''' <summary>What an item of the full-text result menu does: edit the found record, or go to it in its list.</summary>

@@ -21,7 +21,7 @@ Namespace Pouzivane.Enums
         Automaticky = Predvolene
         Nezobrazen = Skryt
         ZobrazAutoProgressBar = Zobrazit
-        ObjektoveUdajeOblast = 1000
+        <Global.System.ComponentModel.Browsable(False)> ObjektoveUdajeOblast = 1000
         Nic = Skryt
         iNic = Skryt
     End Enum

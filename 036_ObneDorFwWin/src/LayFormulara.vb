@@ -1247,7 +1247,7 @@ Public Class LayFormulara
         Save
         Restore
         ' Further names other files use; each has a value of its own (none of the cases above).
-        NASTAV = 1000
+        <Global.System.ComponentModel.Browsable(False)> NASTAV = 1000
     End Enum
 
 

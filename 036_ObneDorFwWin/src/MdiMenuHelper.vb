@@ -204,7 +204,7 @@ Public Class MdiMenuHelper
 
         ' Only the enum values handled in PridajMenuZaznamDoOkien register a window. Any other
         ' value adds nothing.
-        For Each lTyp In [Enum].GetValues(GetType(enumTypMenuZaznam))
+        For Each lTyp In HodnotyEnumu(GetType(enumTypMenuZaznam))
             PridajMenuZaznamDoOkien(CType([Enum].Parse(GetType(enumTypMenuZaznam), lTyp.ToString), enumTypMenuZaznam), lIconIndex)
         Next
 

@@ -32,16 +32,16 @@ Public Class TypExportuRpt
         Html
         Png
         ' Further names other files use; each has a value of its own (none of the cases above).
-        xlRtf = 1000
-        RichText = 1001
+        <Global.System.ComponentModel.Browsable(False)> xlRtf = 1000
+        <Global.System.ComponentModel.Browsable(False)> RichText = 1001
     End Enum
 
     Public Enum eTypDesigneru
         Clasic
         Ribbon
         ' Further names other files use; each has a value of its own (none of the cases above).
-        RibbonDesigner = 1000
-        ClasicDesigner = 1001
+        <Global.System.ComponentModel.Browsable(False)> RibbonDesigner = 1000
+        <Global.System.ComponentModel.Browsable(False)> ClasicDesigner = 1001
     End Enum
 End Class
 

@@ -64,7 +64,7 @@ Public Class SunZaloha
         Dim xSession As Data.IDataLayerSun = luow.DataLayer
         Dim Subor As String = ""
         Dim odkaz As Object = Nothing
-        Dim Result As String = crmdata.SQLType.ToString()
+        Dim Result As String = NazovHodnoty(crmdata.SQLType)
         Dim strresult As String = vbCrLf & My.Resources._Nepodporovaný_typ_databázy_pr
         Dim zalParametre As String = ""
         PodporujeZalohu = False

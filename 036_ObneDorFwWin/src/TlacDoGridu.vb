@@ -16,15 +16,15 @@ Public Class TlacDoGridu
         <ComponentModel.Description("Vymazané záznamy")>
         VymazaneZaznamy = 9999
         ' Further names other files use; each has a value of its own (none of the cases above).
-        NepohyblivaZasoba = 1000
-        KartaPohybyPO = 1001
-        KartaPohybyPD = 1002
-        KartaPohybyDO = 1003
-        KartaPohybyDD = 1004
-        PrehladStavULimit = 1005
-        PrehladStavULimitOPlneniPoDatumoch = 1006
-        PrehladStavKvoKopie = 1007
-        PrehladStavKvoKopieOPlneniPoDatumoch = 1008
+        <Global.System.ComponentModel.Browsable(False)> NepohyblivaZasoba = 1000
+        <Global.System.ComponentModel.Browsable(False)> KartaPohybyPO = 1001
+        <Global.System.ComponentModel.Browsable(False)> KartaPohybyPD = 1002
+        <Global.System.ComponentModel.Browsable(False)> KartaPohybyDO = 1003
+        <Global.System.ComponentModel.Browsable(False)> KartaPohybyDD = 1004
+        <Global.System.ComponentModel.Browsable(False)> PrehladStavULimit = 1005
+        <Global.System.ComponentModel.Browsable(False)> PrehladStavULimitOPlneniPoDatumoch = 1006
+        <Global.System.ComponentModel.Browsable(False)> PrehladStavKvoKopie = 1007
+        <Global.System.ComponentModel.Browsable(False)> PrehladStavKvoKopieOPlneniPoDatumoch = 1008
     End Enum
 
 #Region "public ..."

@@ -409,8 +409,8 @@ Public Class _frmEditDetail
 
     Public Sub BindImageComboBoxEditEnum(ByVal ctrl As LookUpEditBase, ByVal typEnum As Type, ByVal vlastnost As String, Optional ByVal pridatPrazdny As Boolean = True)
         Dim hodnoty As New List(Of KeyValuePair(Of Object, String))
-        For Each v In [Enum].GetValues(typEnum)
-            hodnoty.Add(New KeyValuePair(Of Object, String)(v, v.ToString()))
+        For Each v In HodnotyEnumu(typEnum)
+            hodnoty.Add(New KeyValuePair(Of Object, String)(v, NazovHodnoty(CType(v, [Enum]))))
         Next
         ctrl.Properties.DataSource = hodnoty
         ctrl.Properties.DisplayMember = "Value"

@@ -124,7 +124,7 @@ Public Class bEnumGridLookUpEdit
 
         ' Here the list items are the enum values themselves, so EditValue is the enum value, with
         ' no Key/Value members.
-        Properties.DataSource = [Enum].GetValues(in_Enum)
+        Properties.DataSource = HodnotyEnumu(in_Enum)
         Me.lenum = in_Enum
 
         If Not IsNothing(in_Me) AndAlso Not IsNothing(in_Me.EditObject) Then

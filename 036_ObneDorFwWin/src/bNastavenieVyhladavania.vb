@@ -27,7 +27,7 @@ Imports DevExpress.XtraEditors.Controls
     End Sub
     Private Sub NaplnPoleEnum()
         PoleEnum = New Dictionary(Of Integer, String)
-        Dim DataArr As Array = [Enum].GetValues(Typ)
+        Dim DataArr As Array = HodnotyEnumu(Typ)
         Dim Popis As String
         ' Modes without a description are left out, so they are never shown or saved.
         For Each Data As [Enum] In DataArr

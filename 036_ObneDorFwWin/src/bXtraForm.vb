@@ -559,20 +559,20 @@ Partial Public Class bXtraForm
         TlacitkoUlozit
         TlacitkoZrusit
         ' Further names other files use; each has a value of its own (none of the cases above).
-        HladajControlZvysujIndex = 1000
-        UzaverCyklu = 1001
-        ZrusRiadkyAOpakujFokusNaPrveNevyplnenePole = 1002
-        Riadky = 1003
-        aktivnyControl = 1004
-        Iba_Vo_Vnutri = 1005
-        Pohyb = 1006
-        PrejditNaDalsiuPolozku = 1007
-        CurrentPage = 1008
-        VypnuteCyklovanie = 1009
-        ENTER = 1010
-        VnorenyCyklus = 1011
-        Osetruje = 1012
-        IgnorovatTlacitka = 1013
+        <Global.System.ComponentModel.Browsable(False)> HladajControlZvysujIndex = 1000
+        <Global.System.ComponentModel.Browsable(False)> UzaverCyklu = 1001
+        <Global.System.ComponentModel.Browsable(False)> ZrusRiadkyAOpakujFokusNaPrveNevyplnenePole = 1002
+        <Global.System.ComponentModel.Browsable(False)> Riadky = 1003
+        <Global.System.ComponentModel.Browsable(False)> aktivnyControl = 1004
+        <Global.System.ComponentModel.Browsable(False)> Iba_Vo_Vnutri = 1005
+        <Global.System.ComponentModel.Browsable(False)> Pohyb = 1006
+        <Global.System.ComponentModel.Browsable(False)> PrejditNaDalsiuPolozku = 1007
+        <Global.System.ComponentModel.Browsable(False)> CurrentPage = 1008
+        <Global.System.ComponentModel.Browsable(False)> VypnuteCyklovanie = 1009
+        <Global.System.ComponentModel.Browsable(False)> ENTER = 1010
+        <Global.System.ComponentModel.Browsable(False)> VnorenyCyklus = 1011
+        <Global.System.ComponentModel.Browsable(False)> Osetruje = 1012
+        <Global.System.ComponentModel.Browsable(False)> IgnorovatTlacitka = 1013
     End Enum
     Private _EnterCyklus As eEnterCyklus
     Public Property EnterCyklus As eEnterCyklus

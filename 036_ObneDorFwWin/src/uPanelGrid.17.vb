@@ -362,13 +362,13 @@ Partial Public Class uPanelGrid
         ' returns them. Negative values are skipped and use up no name. Extra names are ignored. A
         ' name whose resource is not an image still uses up its slot. Example: values 0, 1, 2 with
         ' names {"a","b"} give 0→a, 1→b and leave 2 without a picture.
-        For Each enumValue As Integer In [Enum].GetValues(TypEnumu)
+        For Each enumValue As Integer In HodnotyEnumu(TypEnumu)
             If enumValue >= 0 Then
                 If lindex >= NameImage.Length Then
                     Exit For
                 End If
                 limage1 = TryCast(lResourceManager.GetObject(NameImage(lindex)), System.Drawing.Image)
-                lname = [Enum].GetName(TypEnumu, enumValue)
+                lname = NazovHodnoty(CType([Enum].ToObject(TypEnumu, enumValue), [Enum]))
 
                 If limage1 IsNot Nothing Then
                     imageCollection.AddImage(limage1, lname)

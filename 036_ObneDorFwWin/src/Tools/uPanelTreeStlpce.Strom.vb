@@ -54,7 +54,7 @@ Partial Public Class uPanelTreeStlpce
     End Function
 
     Private Shared Function ZoznamEnum(typ As Type) As RepositoryItemLookUpEdit
-        Return New RepositoryItemLookUpEdit() With {.DataSource = [Enum].GetValues(typ)}
+        Return New RepositoryItemLookUpEdit() With {.DataSource = HodnotyEnumu(typ)}
     End Function
 
     ''' <summary>Edits in the cell editors go to the node's cell (EventChange1).</summary>

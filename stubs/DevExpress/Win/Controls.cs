@@ -316,7 +316,19 @@ namespace DevExpress.XtraEditors.Controls
         public int Add(object value, CheckState state, bool enabled) => Add(new CheckedListBoxItem(value, state) { Enabled = enabled });
         public void AddRange(CheckedListBoxItem[] items) { foreach (var i in items) List.Add(i); Changed(); }
         public List<object> GetCheckedValues() => this.Cast<CheckedListBoxItem>().Where(i => i.CheckState == CheckState.Checked).Select(i => i.Value).ToList();
-        public void AddEnum(Type enumType) { foreach (var v in Enum.GetValues(enumType)) Add(new CheckedListBoxItem(v, v.ToString())); }
+        public void AddEnum(Type enumType)
+        {
+            // Each value once, under its first declared name (a value may have several names).
+            var seen = new HashSet<object>();
+            var fields = enumType.GetFields(System.Reflection.BindingFlags.Public | System.Reflection.BindingFlags.Static);
+            foreach (var v in Enum.GetValues(enumType))
+            {
+                if (!seen.Add(v)) continue;
+                var first = fields.First(f => Equals(f.GetValue(null), v));
+                if (first.GetCustomAttributes(typeof(BrowsableAttribute), false).Cast<BrowsableAttribute>().Any(b => !b.Browsable)) continue;
+                Add(new CheckedListBoxItem(v, first.Name));
+            }
+        }
         public void AddEnum<T>() => AddEnum(typeof(T));
         public new IEnumerator<CheckedListBoxItem> GetEnumerator() { foreach (CheckedListBoxItem i in List) yield return i; }
     }

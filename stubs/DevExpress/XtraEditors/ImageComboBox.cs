@@ -44,10 +44,14 @@ namespace DevExpress.XtraEditors.Controls
         public void AddEnum(Type enumType) => AddEnum(enumType, false);
         public void AddEnum(Type enumType, bool addEnumeratorIntegerValues)
         {
+            // A value with several names (aliases) is offered once, under the name it was declared with first.
+            var seen = new System.Collections.Generic.HashSet<object>();
             foreach (var f in enumType.GetFields(BindingFlags.Public | BindingFlags.Static))
             {
                 var caption = f.GetCustomAttribute<DescriptionAttribute>()?.Description ?? f.Name;
                 var value = f.GetValue(null);
+                if (!seen.Add(value)) continue;
+                if (f.GetCustomAttribute<BrowsableAttribute>()?.Browsable == false) continue;
                 Add(new ImageComboBoxItem(caption, addEnumeratorIntegerValues ? Convert.ChangeType(value, Enum.GetUnderlyingType(enumType)) : value));
             }
         }
