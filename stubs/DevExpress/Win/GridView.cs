@@ -396,6 +396,12 @@ namespace DevExpress.XtraGrid.Views.Grid
             if (app.Options.UseForeColor && !app.ForeColor.IsEmpty) e.CellStyle.ForeColor = app.ForeColor;
             if (app.Options.UseFont) e.CellStyle.Font = app.Font;
             if (app.TextOptions.HAlignment != HorzAlignment.Default) e.CellStyle.Alignment = app.TextOptions.HAlignment == HorzAlignment.Far ? DataGridViewContentAlignment.MiddleRight : app.TextOptions.HAlignment == HorzAlignment.Center ? DataGridViewContentAlignment.MiddleCenter : DataGridViewContentAlignment.MiddleLeft;
+            // An enum value shows the name it was declared with first (a value may have further names).
+            if (e.Value is Enum ev && e.DesiredType == typeof(string))
+            {
+                var f = ev.GetType().GetFields(System.Reflection.BindingFlags.Public | System.Reflection.BindingFlags.Static).FirstOrDefault(x => Equals(x.GetValue(null), ev));
+                if (f != null) { e.Value = f.Name; e.FormattingApplied = true; }
+            }
         }
         /// <summary>What lies at a point of the grid: row, column, header.</summary>
         public GridHitInfo CalcHitInfo(Point pt)
