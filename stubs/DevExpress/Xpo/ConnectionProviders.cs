@@ -343,9 +343,23 @@ namespace DevExpress.Xpo.DB
             if (column.IsKey && column.IsIdentity && !forTableCreate) sb.Append(" ").Append(IdentityColumnDefinition);
             else if (column.IsKey || !column.IsNullable) sb.Append(" NOT NULL");
             else sb.Append(" NULL");
+            // ColumnDefaultValueAttribute: rows that exist when the column is added read this value (a constant of the program, not user data).
+            if (column.DefaultValue != null) sb.Append(" DEFAULT ").Append(FormatDefaultValue(column.DefaultValue));
             return sb.ToString();
         }
         protected virtual string IdentityColumnDefinition => "primary key";
+        /// <summary>A column default written as an SQL literal: booleans as 1/0, numbers invariant, text quoted.</summary>
+        protected virtual string FormatDefaultValue(object value)
+        {
+            switch (value)
+            {
+                case bool b: return b ? "1" : "0";
+                case string str: return "'" + str.Replace("'", "''") + "'";
+                case Enum e: return Convert.ToInt64(e).ToString(System.Globalization.CultureInfo.InvariantCulture);
+                case IFormattable f when !(value is DateTime): return f.ToString(null, System.Globalization.CultureInfo.InvariantCulture);
+                default: return "'" + Convert.ToString(value, System.Globalization.CultureInfo.InvariantCulture).Replace("'", "''") + "'";
+            }
+        }
         public virtual string GetSqlCreateColumnType(DBTable table, DBColumn column)
         {
             if (!string.IsNullOrEmpty(column.DBTypeName)) return column.DBTypeName;
@@ -773,6 +787,7 @@ namespace DevExpress.Xpo.DB
             return base.ConvertToDbParameter(value);
         }
         protected override string GetSqlCreateColumnTypeForBoolean(DBTable table, DBColumn column) => "boolean";
+        protected override string FormatDefaultValue(object value) => value is bool b ? (b ? "true" : "false") : base.FormatDefaultValue(value);
         protected override string GetSqlCreateColumnTypeForByte(DBTable table, DBColumn column) => "smallint";
         protected override string GetSqlCreateColumnTypeForString(DBTable table, DBColumn column) => column.Size > 0 && column.Size <= 4000 ? "varchar(" + column.Size + ")" : "text";
         protected override string GetSqlCreateColumnTypeForDecimal(DBTable table, DBColumn column) => "numeric(28,8)";

@@ -353,7 +353,7 @@ namespace DevExpress.Xpo.Metadata
             var ct = DBColumn.GetColumnType(StorageType, true);
             if (ct == DBColumnType.Unknown) return null;
             int size = ct == DBColumnType.String ? MappingFieldSize : 0;
-            return new DBColumn(MappingField, IsKey, (FindAttributeInfo(typeof(DbTypeAttribute)) as DbTypeAttribute)?.DbColumnTypeName, size < 0 ? 0 : size, ct) { IsIdentity = IsIdentity };
+            return new DBColumn(MappingField, IsKey, (FindAttributeInfo(typeof(DbTypeAttribute)) as DbTypeAttribute)?.DbColumnTypeName, size < 0 ? 0 : size, ct) { IsIdentity = IsIdentity, DefaultValue = (FindAttributeInfo(typeof(ColumnDefaultValueAttribute)) as ColumnDefaultValueAttribute)?.DefaultValue };
         }
         public override string ToString() => Name;
         internal static bool IsStorable(Type t, XPDictionary d)
