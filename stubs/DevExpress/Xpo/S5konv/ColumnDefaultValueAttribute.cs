@@ -1,5 +1,6 @@
-// Stands in for XPO's ColumnDefaultValueAttribute: the default a member's column gets in the database, so that rows
-// existing when the column is added read that value (041 gives run-time members a default this way).
+// Stands in for XPO's ColumnDefaultValueAttribute: the default value of a persistent member's column
+// (041 gives new Boolean columns of existing tables their value for the rows already there); it keeps
+// the value for whoever creates the column.
 using System;
 
 namespace DevExpress.Xpo
