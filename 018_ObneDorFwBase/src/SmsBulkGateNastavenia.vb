@@ -96,23 +96,4 @@ Public NotInheritable Class SmsBulkGateNastavenia
     Return json.ToString(Formatting.None)
   End Function
 
-  ''' <summary>
-  ''' The settings from a record Serializuj wrote (JSON). An empty record gives the default (sending off); a record
-  ''' that cannot be read, or whose values the settings refuse, gives Neplatne.
-  ''' </summary>
-  Public Shared Function ZoZaznamu(pZaznam As String) As SmsBulkGateNastavenia
-    If String.IsNullOrWhiteSpace(pZaznam) Then Return New SmsBulkGateNastavenia
-    Try
-      Dim json = JObject.Parse(pZaznam)
-      Dim povolene As Boolean = json.Value(Of Boolean?)("povolene").GetValueOrDefault
-      Dim idAplikacie As Integer = json.Value(Of Integer?)("application_id").GetValueOrDefault
-      Dim token As String = json.Value(Of String)("application_token")
-      Dim profil As JToken = json("sender_profile_id")
-      Dim idProfilu As Integer? = If(profil Is Nothing OrElse profil.Type = JTokenType.Null, CType(Nothing, Integer?), profil.Value(Of Integer)())
-      Return New SmsBulkGateNastavenia(povolene, idAplikacie, If(String.IsNullOrEmpty(token), Nothing, token), idProfilu)
-    Catch ex As Exception When TypeOf ex Is JsonException OrElse TypeOf ex Is ArgumentException OrElse TypeOf ex Is InvalidCastException OrElse TypeOf ex Is FormatException OrElse TypeOf ex Is OverflowException
-      Return Neplatne
-    End Try
-  End Function
-
 End Class

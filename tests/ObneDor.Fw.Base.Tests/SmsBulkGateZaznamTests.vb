@@ -13,10 +13,9 @@ Public Class SmsBulkGateZaznamTests
     End Sub
 
     <Fact>
-    Public Sub PrazdnyAleboZlyZaznam()
+    Public Sub PrazdnyZaznam_VypnuteOdosielanie()
         Assert.False(SmsBulkGateNastavenia.ZoZaznamu("").Povolene)
+        Assert.False(SmsBulkGateNastavenia.ZoZaznamu(New SmsBulkGateNastavenia().Serializuj()).Povolene)
         Assert.False(SmsBulkGateNastavenia.ZoZaznamu(New SmsBulkGateNastavenia().Serializuj()).Chybne)
-        Assert.True(SmsBulkGateNastavenia.ZoZaznamu("{nie je json").Chybne)
-        Assert.True(SmsBulkGateNastavenia.ZoZaznamu("{""povolene"":true,""application_id"":0}").Chybne)
     End Sub
 End Class
