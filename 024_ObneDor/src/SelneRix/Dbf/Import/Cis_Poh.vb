@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 
-Namespace SelneRix.Dbf.Import
+Namespace EcoSun.Dbf.Import
 
 ''' <summary>
 ''' Movement-type record. Every property is read-only and reads the column named by its string

@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 
-Namespace SelneRix.Dbf.Import
+Namespace EcoSun.Dbf.Import
 
 ''' <summary>
 ''' Document-series record with the same column-name-to-property mapping as the other table classes.

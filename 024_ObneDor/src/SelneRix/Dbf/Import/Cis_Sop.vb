@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 
-Namespace SelneRix.Dbf.Import
+Namespace EcoSun.Dbf.Import
 
 ''' <summary>
 ''' Product-group record. Every column except dat_zmen is read as text.

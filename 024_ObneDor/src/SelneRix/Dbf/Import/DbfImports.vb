@@ -1,4 +1,4 @@
-Namespace SelneRix.Dbf.Import
+Namespace EcoSun.Dbf.Import
 	''' <summary>
 	''' Karty maps one row of the item table onto typed, read-only properties. It keeps no fields of
 	''' its own. Every getter asks the VfpDbf base for the named column of the row it currently

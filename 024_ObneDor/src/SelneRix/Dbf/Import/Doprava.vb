@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 
-Namespace SelneRix.Dbf.Import
+Namespace EcoSun.Dbf.Import
 
 ''' <summary>
 ''' Transport record with three text columns, each returned under its original name.

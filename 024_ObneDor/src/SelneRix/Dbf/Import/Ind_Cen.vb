@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 
-Namespace SelneRix.Dbf.Import
+Namespace EcoSun.Dbf.Import
 
 ''' <summary>
 ''' Price-list record. Prices are grouped by a numeric suffix from 1 to 6. Each group has cena_pN,

@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 
-Namespace SelneRix.Dbf.Import
+Namespace EcoSun.Dbf.Import
 
 ''' <summary>
 ''' Price-list directory record. ind_zaz has the same column name as Ind_Cen.ind_zaz. ind_zaz2 is a

@@ -1,6 +1,6 @@
 Imports ObneDor.SelneRix.Dbf
 
-Namespace SelneRix.Dbf.Import
+Namespace EcoSun.Dbf.Import
 
 ''' <summary>
 ''' Read-only view over one legacy table. It keeps no values of its own: every property calls the

@@ -1,4 +1,4 @@
-Namespace SelneRix.Dbf.Import
+Namespace EcoSun.Dbf.Import
 	''' <summary>
 	''' Read-only view of the current row. Every property calls the base reader on each access and
 	''' this class stores nothing, so values follow whatever row the VfpDbf base is on.

@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 
-Namespace SelneRix.Dbf.Import
+Namespace EcoSun.Dbf.Import
 ''' <summary>
 ''' Column schema record read through the same row accessors as the table classes. Each property
 ''' returns the column with the same name.
