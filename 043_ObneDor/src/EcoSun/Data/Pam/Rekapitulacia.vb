@@ -1,4 +1,4 @@
-Namespace EcoSun.Data.Pam
+Namespace Global.ObneDor.EcoSun.Data.Pam
 
   ''' <summary>
   ''' As a Structure, assignment copies all fields; editing an element taken from a list changes

@@ -207,7 +207,6 @@ Partial Public Class SocPoist_B2B_API
         Public Property format As String
     End Class
     Partial Public Class Actualnpneplati
-        Public Property type As String
     End Class
 End Class
 End Namespace

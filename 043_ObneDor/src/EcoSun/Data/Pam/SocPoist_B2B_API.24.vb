@@ -223,7 +223,6 @@ Partial Public Class SocPoist_B2B_API
         Public Property [type] As String
     End Class
     Partial Public Class Cislovykazu
-        Public Property [type] As String
     End Class
 
 End Class

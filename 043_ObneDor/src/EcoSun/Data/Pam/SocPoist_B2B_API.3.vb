@@ -210,8 +210,6 @@ Partial Public Class SocPoist_B2B_API
     End Class
 
     Partial Public Class ApplicationJson5
-        Public Property schema As Schema15
-        Public Property example As Example6
     End Class
 #End Region
 

@@ -204,13 +204,11 @@ Partial Public Class SocPoist_B2B_API
 
 
     Partial Public Class Fos
-        Public Property type As String
         ''' <summary>
         ''' In JSON Schema, additionalProperties gives the schema for values under keys not listed
         ''' by name, so Fos describes an object whose entries each follow Additionalproperties
         ''' rather than one fixed shape.
         ''' </summary>
-        Public Property additionalProperties As Additionalproperties
     End Class
 End Class
 End Namespace

@@ -192,7 +192,6 @@ Partial Public Class SocPoist_B2B_API
     End Class
 
     Partial Public Class Rodnecislo5
-        Public Property type As String
     End Class
 
 End Class

@@ -194,7 +194,6 @@ Partial Public Class SocPoist_B2B_API
     End Class
 
     Partial Public Class Content22
-        Public Property lipa As Lipa14
     End Class
 End Class
 End Namespace

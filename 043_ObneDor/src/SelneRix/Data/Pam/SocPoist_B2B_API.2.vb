@@ -1,4 +1,4 @@
-Namespace SelneRix.Data.Pam
+Namespace EcoSun.Data.Pam
 Partial Public Class SocPoist_B2B_API
 
 #Region "Classes"

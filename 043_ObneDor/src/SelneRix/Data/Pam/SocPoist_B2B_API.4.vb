@@ -5,7 +5,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.SelneRix.Data.Metadata
 Imports ObneDor.SelneRix.Data.Pam
 
-Namespace SelneRix.Data.Pam
+Namespace EcoSun.Data.Pam
 Partial Public Class SocPoist_B2B_API
 
 
@@ -286,11 +286,6 @@ Partial Public Class SocPoist_B2B_API
     End Class
 
     Partial Public Class Properties50
-        ''' <summary>
-        ''' Private, so only members of Properties50 can read or set it, and it stays Nothing until
-        ''' one of them assigns it.
-        ''' </summary>
-        Private _binaryStream As Binarystream
     End Class
 
 End Class

@@ -5,7 +5,6 @@ Partial Public Class SocPoist_B2B_API
 
 #Region "DataContracts"
 	Partial Public Class Pjcpobocka
-		Public Property ref As String
 	End Class
     Public Class Enumerations
 

@@ -428,7 +428,6 @@ Namespace EcoSun.Data.Pam.spapi
         Partial Public Class Cislovykazu
 
             '''<remarks/>
-            Public Property type As String
         End Class
     End Class
 

@@ -257,7 +257,6 @@ Partial Public Class SocPoist_B2B_API
 
     Partial Public Class Validfrombefore01072018
 
-        Public Property type As String
 
     End Class
 

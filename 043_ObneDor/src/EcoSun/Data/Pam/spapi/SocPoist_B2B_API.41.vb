@@ -173,7 +173,6 @@ Partial Public Class SocPoist_B2B_API
         ''' Rodnecislo5 is partial, so further members may be declared in another part. This part
         ''' holds only the type, which stays Nothing unless it is set.
         ''' </summary>
-        Public Property type As String
     End Class
 
 End Class

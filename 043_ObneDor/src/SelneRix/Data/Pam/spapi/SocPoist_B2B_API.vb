@@ -1,4 +1,4 @@
-Namespace SelneRix.Data.Pam.spapi
+Namespace EcoSun.Data.Pam.spapi
     Partial Public Class SocPoist_B2B_API
 
         ''' <summary>
