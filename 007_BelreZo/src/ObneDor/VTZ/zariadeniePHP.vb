@@ -1,4 +1,3 @@
-Imports System.ComponentModel
 Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
 
