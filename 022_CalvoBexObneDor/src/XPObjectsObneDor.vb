@@ -484,7 +484,7 @@ Namespace Global.CalvoBex
         ''' </summary>
         Private Function GetSecurityCriteria(lFixedFilterCriteria As CriteriaOperator) As Object
             ' Nastavenie kriterii : pristupneho hladiska
-            If NoSecurity Or ObneDor.GlobalData.GlobalCollectionSecurity = GlobalData.CollectionSecurity.Off Then Return lFixedFilterCriteria
+            If NoSecurity Or GlobalData.GlobalCollectionSecurity = GlobalData.CollectionSecurity.Off Then Return lFixedFilterCriteria
             ' Only classes whose direct base is XPObjectObneDor get filtered. A class one level
             ' further down has a different BaseType and gets no security criteria.
             If ObjectType.BaseType Is GetType(XPObjectObneDor) Then

@@ -30,7 +30,7 @@ Namespace CRM
         End Property
 
         Private _Kod As String
-        <ShowInGrid(CalvoBex.ObneDor.CRM.GlobalData.InGrid.Visible)>
+        <ShowInGrid(CalvoBex.GlobalData.InGrid.Visible)>
         <Size(10)>
         <DisplayName("Kód")>
         Public Property Kod As String

@@ -91,7 +91,7 @@ Namespace CRM
         <DisplayName("Banka")>
         <ShowInGrid>
         Private _BankUstav As Banka
-        <ShowInGrid(CalvoBex.ObneDor.CRM.GlobalData.InGrid.Visible)>
+        <ShowInGrid(CalvoBex.GlobalData.InGrid.Visible)>
         Public Property BankUstav As Banka
             Get
                 Return _BankUstav

@@ -31,7 +31,7 @@ Namespace CRM
 
         Private _Nazov As String
         <Size(50)>
-        <ShowInGrid(CalvoBex.ObneDor.CRM.GlobalData.InGrid.Visible)>
+        <ShowInGrid(CalvoBex.GlobalData.InGrid.Visible)>
         <DisplayName("Názov")>
         Public Property Nazov As String
             Get

@@ -31,7 +31,7 @@ Namespace CRM
         Private _Nazov As String
         <DisplayName("Názov")>
         <Size(50)>
-        <ShowInGrid(CalvoBex.ObneDor.CRM.GlobalData.InGrid.Visible)>
+        <ShowInGrid(CalvoBex.GlobalData.InGrid.Visible)>
         Public Property Nazov As String
             Get
                 Return _Nazov

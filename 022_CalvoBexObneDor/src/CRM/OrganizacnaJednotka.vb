@@ -31,7 +31,7 @@ Namespace CRM
 
         Private _OrgJed As String
         <Size(10)>
-        <ShowInGrid(CalvoBex.ObneDor.CRM.GlobalData.InGrid.Visible)>
+        <ShowInGrid(CalvoBex.GlobalData.InGrid.Visible)>
         Public Property OrgJed As String
             Get
                 Return _OrgJed
@@ -44,7 +44,7 @@ Namespace CRM
         End Property
 
         Private _Popis As String
-        <ShowInGrid(CalvoBex.ObneDor.CRM.GlobalData.InGrid.Visible)>
+        <ShowInGrid(CalvoBex.GlobalData.InGrid.Visible)>
         <Size(30)>
         Public Property Popis As String
             Get

@@ -16,15 +16,15 @@ Public Class ProduktKarta
         MyBase.New(session)
     End Sub
 
-    Private _Oid As System.Guid
+    Private _Oid As Global.System.Guid
     <Key(True)>
-    Public Property Oid As System.Guid
+    Public Property Oid As Global.System.Guid
         Get
             Return _Oid
         End Get
-        Set(value As System.Guid)
+        Set(value As Global.System.Guid)
             ' Setting through SetPropertyValue lets XPO track the change and save it.
-            SetPropertyValue(Of System.Guid)("Oid", _Oid, value)
+            SetPropertyValue(Of Global.System.Guid)("Oid", _Oid, value)
         End Set
     End Property
 

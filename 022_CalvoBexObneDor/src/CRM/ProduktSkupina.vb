@@ -15,17 +15,17 @@ Public Class ProduktSkupina
         MyBase.New(session)
     End Sub
 
-    Private _Oid As System.Guid
+    Private _Oid As Global.System.Guid
     ''' <summary>
     ''' Key(True) makes XPO assign a new Guid on the first save.
     ''' </summary>
     <Key(True)>
-    Public Property Oid As System.Guid
+    Public Property Oid As Global.System.Guid
         Get
             Return _Oid
         End Get
-        Set(value As System.Guid)
-            SetPropertyValue(Of System.Guid)("Oid", _Oid, value)
+        Set(value As Global.System.Guid)
+            SetPropertyValue(Of Global.System.Guid)("Oid", _Oid, value)
         End Set
     End Property
 

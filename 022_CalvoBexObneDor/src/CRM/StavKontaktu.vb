@@ -29,7 +29,7 @@ Namespace CRM
         End Property
 
         Private _Stav As String
-        <ShowInGrid(CalvoBex.ObneDor.CRM.GlobalData.InGrid.Visible)>
+        <ShowInGrid(CalvoBex.GlobalData.InGrid.Visible)>
         <Size(50)>
         Public Property Stav As String
             Get

@@ -33,8 +33,8 @@ Public Class ExportOASIS
     ''' Nothing when no row matched.
     ''' </summary>
     Public Function ZistiZ_r1_zDododu(lOrganizacia As ObneDor.CRM.Organizacia, ByRef lfoundZ_r1 As String) As Boolean
-        If My.Computer.FileSystem.FileExists(lDododCesta) = False Then
-            GlobalDataError.WriteErrorLog(New Exception, "Neexistuje exportný súbor " & lDododCesta)
+        If ObneDor.My.Computer.FileSystem.FileExists(lDododCesta) = False Then
+            GlobalDataError.WriteErrorLog(New Exception, "Neexistuje exportný súbor " & lDododCesta, Nothing)
             Return False
         End If
         ' Data Source is the folder, so each .dbf in it is opened as a table named after its file.
