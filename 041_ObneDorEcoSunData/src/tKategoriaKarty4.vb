@@ -25,7 +25,7 @@ Public Class tKategoriaKarty4
     <Indexed>
     <DXDisplayName(GetType(tKategoriaKarty4), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
     <GroupField("Systémové polia")>
-    Public Property iPoradieRiadku() As Decimal Implements iPoradie.PoradieRiadku
+    Public Property iPoradieRiadku() As Decimal Implements iPoradie.iPoradieRiadku
         Get
             Return _PoradieRiadku
         End Get

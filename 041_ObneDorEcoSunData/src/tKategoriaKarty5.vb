@@ -27,7 +27,7 @@ Public Class tKategoriaKarty5
     <Indexed>
     <DXDisplayName(GetType(tKategoriaKarty5), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
     <VisibleForReport>
-    Public Property iPoradieRiadku() As Decimal Implements iPoradie.PoradieRiadku
+    Public Property iPoradieRiadku() As Decimal Implements iPoradie.iPoradieRiadku
         Get
             Return _PoradieRiadku
         End Get

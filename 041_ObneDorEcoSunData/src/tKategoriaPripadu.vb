@@ -23,7 +23,7 @@ Public Class tKategoriaPripadu
     ''' Indexed row-order value that iPoradie.PoradieRiadku maps to.
     ''' </summary>
     <Indexed> <DXDisplayName(GetType(tKategoriaPripadu), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")> <GroupField("Systémové polia")>
-    Public Property iPoradieRiadku As Decimal Implements iPoradie.PoradieRiadku
+    Public Property iPoradieRiadku As Decimal Implements iPoradie.iPoradieRiadku
 
     <DXDisplayName(GetType(tKategoriaPripadu), "EcoSunDataRes", "Typ", "Typ")>
     Public Property Typ As eTypPripadu
@@ -59,7 +59,7 @@ Public Class tKategoriaPripadu
     Public Property PodKategorie As String
 
     <DXDisplayName(GetType(tKategoriaPripadu), "EcoSunDataRes", "LogString", "LogString")>
-    Public Overrides ReadOnly Property LogString As String Implements iPoradie.LogString
+    Public Overrides ReadOnly Property LogString As String
         Get
             Return Me.Nazov
         End Get

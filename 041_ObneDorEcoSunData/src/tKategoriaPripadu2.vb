@@ -18,7 +18,7 @@ Public Class tKategoriaPripadu2
     ''' Indexed row-order value that iPoradie.PoradieRiadku maps to.
     ''' </summary>
     <Indexed> <DXDisplayName(GetType(tKategoriaPripadu2), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")> <GroupField("Systémové polia")>
-    Public Property iPoradieRiadku As Decimal Implements iPoradie.PoradieRiadku
+    Public Property iPoradieRiadku As Decimal Implements iPoradie.iPoradieRiadku
 
     <DXDisplayName(GetType(tKategoriaPripadu2), "EcoSunDataRes", "Typ", "Typ")>
     Public Property Typ As eTypPripadu
@@ -50,7 +50,7 @@ Public Class tKategoriaPripadu2
     Public Property Nazov As String
 
     <DXDisplayName(GetType(tKategoriaPripadu2), "EcoSunDataRes", "LogString", "LogString")>
-    Public Overrides ReadOnly Property LogString As String Implements iPoradie.LogString
+    Public Overrides ReadOnly Property LogString As String
         Get
             ' Nothing while Nazov is unset.
             Return Me.Nazov

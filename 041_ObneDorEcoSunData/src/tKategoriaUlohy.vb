@@ -13,7 +13,7 @@ Public Class tKategoriaUlohy
 
 
     <Indexed> <DXDisplayName(GetType(tKategoriaUlohy), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")> <GroupField("Systémové polia")>
-    Public Property iPoradieRiadku As Decimal Implements iPoradie.PoradieRiadku
+    Public Property iPoradieRiadku As Decimal Implements iPoradie.iPoradieRiadku
 
     <Size(30), ShowInGrid()>
     <DXDisplayName(GetType(tKategoriaUlohy), "EcoSunDataRes", "Nazov", "Názov")>
@@ -35,7 +35,7 @@ Public Class tKategoriaUlohy
     End Property
 
     <DXDisplayName(GetType(tKategoriaUlohy), "EcoSunDataRes", "LogString", "LogString")>
-    Public Overrides ReadOnly Property LogString As String Implements iPoradie.LogString
+    Public Overrides ReadOnly Property LogString As String
         Get
             Return Me.Nazov
         End Get

@@ -8,9 +8,9 @@ Imports ObneDor.Fw.Data
 ''' <summary>
 ''' Simple lookup table of norm levels, each with a code and a name.
 ''' </summary>
-<Fw.Aplikacia(eAplikaciaTyp.FwEcoSun),
-    Fw.TypTabulky(Fw.TypTabulkyAttribute.Ciselnik.JednoduchyCiselnik),
-    Fw.NazovTabulky("Úroveň normy", "Úrovne noriem")>
+<Fw.Data.Aplikacia(eAplikaciaTyp.FwEcoSun),
+    Fw.Data.TypTabulky(Fw.Data.TypTabulkyAttribute.Ciselnik.JednoduchyCiselnik),
+    Fw.Data.NazovTabulky("Úroveň normy", "Úrovne noriem")>
 Public Class tNormaUroven
     Inherits XpoEcoSun
 

@@ -6,8 +6,8 @@ Imports ObneDor.Fw.Data
 Imports System.ComponentModel
 
 
-<Fw.Aplikacia(eAplikaciaTyp.FwEcoSun),
-    Fw.NazovTabulky("Školenie", "Školenia")>
+<Fw.Data.Aplikacia(eAplikaciaTyp.FwEcoSun),
+    Fw.Data.NazovTabulky("Školenie", "Školenia")>
 Public Class tSkolenieNove
     Inherits XpoEcoSun
 
@@ -51,9 +51,9 @@ Public Class tSkolenieNove
     ''' </summary>
     <Aggregated, Association("Skolenie-Prilohy", GetType(tPriloha))>
     <DXDisplayName(GetType(tSkolenieNove), "EcoSunDataRes", "Pro_tSkolenieNove_Prilohy_Prilohy_Caption", "Prilohy")>
-    Public ReadOnly Property Prilohy As Fw.XPCollectionSun
+    Public ReadOnly Property Prilohy As Fw.Data.XPCollectionSun
         Get
-            Return CType(GetCollection("Prilohy"), Fw.XPCollectionSun)
+            Return CType(GetCollection("Prilohy"), Fw.Data.XPCollectionSun)
         End Get
     End Property
 
@@ -115,10 +115,10 @@ Public Class tSkolenieNove
     ''' </summary>
     <Aggregated, Association("SkolenieUcastnici-SkolenieNove", GetType(tSkolenieUcastnik))>
     <DXDisplayName(GetType(tSkolenieNove), "EcoSunDataRes", "Ucastnici", "Účastníci")>
-    Public ReadOnly Property Ucastnici As Fw.XPCollectionSun
+    Public ReadOnly Property Ucastnici As Fw.Data.XPCollectionSun
         Get
             ' The string passed to GetCollection must equal the property name.
-            Return CType(GetCollection("Ucastnici"), Fw.XPCollectionSun)
+            Return CType(GetCollection("Ucastnici"), Fw.Data.XPCollectionSun)
         End Get
     End Property
 

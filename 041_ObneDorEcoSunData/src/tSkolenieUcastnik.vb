@@ -6,8 +6,8 @@ Imports ObneDor.Fw.Data
 Imports System.ComponentModel
 
 
-<Fw.Aplikacia(eAplikaciaTyp.FwEcoSun),
-    Fw.NazovTabulky("Účastník školenia", "Účastníci školení")>
+<Fw.Data.Aplikacia(eAplikaciaTyp.FwEcoSun),
+    Fw.Data.NazovTabulky("Účastník školenia", "Účastníci školení")>
 Public Class tSkolenieUcastnik
     Inherits XpoEcoSun
 

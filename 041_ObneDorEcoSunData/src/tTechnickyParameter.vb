@@ -15,7 +15,7 @@ Public Class tTechnickyParameter
     Public Shared GridForm As Type
     <Indexed, GroupField("Systémové polia")>
     <DXDisplayName(GetType(tTechnickyParameter), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
-    Public Property iPoradieRiadku As Decimal Implements iPoradie.PoradieRiadku
+    Public Property iPoradieRiadku As Decimal Implements iPoradie.iPoradieRiadku
     <Size(100), ShowInGrid(InGrid.True), DXDisplayName(GetType(tTechnickyParameter), "EcoSunDataRes", NameOf(Nazov), "Názov")>
     Public Property Nazov As String
     <ShowInGrid(InGrid.True), DXDisplayName(GetType(tTechnickyParameter), "EcoSunDataRes", NameOf(HodnotaText), "Hodnota (textová)")>

@@ -9,7 +9,7 @@ Imports System.Xml.Linq
 Imports System.Xml
 
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 ''' <summary>
 ''' Each instance owns one HttpClient, and its default headers are shared by every request from that
 ''' instance. Each API call clears and resets them before posting.

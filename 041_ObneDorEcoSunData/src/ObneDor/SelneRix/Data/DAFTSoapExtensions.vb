@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Data
 Imports System.IO
 Imports System.Web.Services.Protocols
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
     Module DAFTSoapExtensions
     #Region " Vars "
         ''' <summary>

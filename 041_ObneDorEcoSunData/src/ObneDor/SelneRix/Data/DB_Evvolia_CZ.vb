@@ -6,7 +6,7 @@ Imports System.Data.Linq.Mapping
 Imports System.Linq.Expressions
 Imports System.ComponentModel
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 <Global.System.Data.Linq.Mapping.TableAttribute(Name:="dbo.[Evvolia_EUR$Dimension Value]")>
 Public Class Evvolia_EUR_Dimension_Value
     Implements System.ComponentModel.INotifyPropertyChanging, System.ComponentModel.INotifyPropertyChanged

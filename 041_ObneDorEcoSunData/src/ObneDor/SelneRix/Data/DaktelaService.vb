@@ -1,10 +1,10 @@
 Imports ObneDor.EcoSun.Data
-Imports ObneDor.SelneRix.Data.Daktela.API
-Imports ObneDor.SelneRix.Data.Daktela.API.Models
+Imports ObneDor.EcoSun.Data.Daktela.API
+Imports ObneDor.EcoSun.Data.Daktela.API.Models
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 Public Class DaktelaService
     Private ReadOnly ADE As AplikaciaDataSelnerix
     Private ReadOnly Daktela As DaktelaApiClient

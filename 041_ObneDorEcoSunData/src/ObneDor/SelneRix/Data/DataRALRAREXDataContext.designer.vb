@@ -9,7 +9,7 @@ Imports System.Data.Linq.Mapping
 Imports System.Linq.Expressions
 
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 Partial Public Class DataRALRAREXDataContext
     Inherits System.Data.Linq.DataContext
 	

@@ -4,7 +4,7 @@ Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
 Imports ObneDor.Fw.Base
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 Partial Public Class DataSpolfunSelneRix
 
     Public Shared Function DajCriteriaAnalytUcet() As CriteriaOperator

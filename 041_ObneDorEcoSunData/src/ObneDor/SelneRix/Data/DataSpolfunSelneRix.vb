@@ -11,7 +11,7 @@ Imports DevExpress.Data.Filtering
 
 Imports ObneDor.SelneRix.Data.Extensions
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
     Partial Public Class DataSpolfunSelneRix
         Private Const constTerminalOrgId As String = "PT"
         Private Const constTerminalOrgNazov As String = "Platobný terminál"

@@ -13,7 +13,7 @@ Imports ObneDor.SelneRix
 Imports System.Windows.Forms
 Imports DevExpress.XtraEditors.Controls
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
     Partial Public Class DatoveFunkcieSelnerix
         ''' <summary>
         ''' Fills the fixed-asset kind catalogue (tDruhMajetok). Each entry is one PridajRiadok call

@@ -13,7 +13,7 @@ Imports System.Linq
 Imports System.Data.Linq
 Imports LinqToDB
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
     Partial Public Class DatoveFunkcieSelnerix
 

@@ -5,7 +5,7 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports DevExpress.Data.Filtering
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
 ''' <summary>
 ''' One arrival or departure of a worker at a point in time, with the break it belongs to.

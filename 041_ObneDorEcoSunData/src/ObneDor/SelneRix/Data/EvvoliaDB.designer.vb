@@ -4,7 +4,7 @@ Option Explicit On
 Imports ObneDor.EcoSun.Data
 #Region " Linq to SQL Code "
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 Partial Public Class Evvolia_EUR_Fixed_Asset
     Public Sub New()
         MyBase.New()

@@ -10,7 +10,7 @@ Imports System.Data.Linq.Mapping
 Imports System.Linq.Expressions
 
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 <Global.System.Data.Linq.Mapping.DatabaseAttribute(Name:="Evvolia_demo")>  _
 Partial Public Class DataEvvoliaDataContext
     Inherits System.Data.Linq.DataContext

@@ -1,6 +1,6 @@
 Imports ObneDor.EcoSun.Data
 Imports Fw = ObneDor.Fw
-Imports Dat = ObneDor.SelneRix.Data
+Imports Dat = ObneDor.EcoSun.Data
 Imports DevExpress.Xpo
 Imports System.Reflection
 Imports BelreZo
@@ -18,7 +18,7 @@ Imports ObneDor.Fw.Win.FormSun
 Imports BelreZo.ObneDor.System
 Imports BelreZo.ObneDor.VTZ
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 ''' <summary>
 ''' Copies records from the source database, reached through Data.cfg, into the application's unit
 ''' of work. Oids and audit fields are kept, and progress is reported through ZmenaPreLog.

@@ -8,7 +8,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
 ''' <summary>
 ''' Copies records from a source data environment, opened by Inicializacia, into the target

@@ -1,7 +1,7 @@
 Imports ObneDor.EcoSun.Data
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
 ''' <summary>
 ''' Tieto konverzie v tejto verzii nie sú uvedené, alebo ich je mozné preskočiť

@@ -1,7 +1,7 @@
 Imports ObneDor.EcoSun.Data
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
 Public Class KonverziaRocnaV3826
     Inherits KonverzBase

@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Data
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
 ''' <summary>
 ''' Tieto konverzie nie sú uvedené, alebo ich je mozné preskočiť

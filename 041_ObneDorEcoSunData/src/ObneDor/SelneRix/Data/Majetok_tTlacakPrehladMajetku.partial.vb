@@ -3,7 +3,7 @@ Imports System.ComponentModel
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Base
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
   ''' <summary>
   ''' Pracovná tabuľka pre tlač majetku
   ''' </summary>

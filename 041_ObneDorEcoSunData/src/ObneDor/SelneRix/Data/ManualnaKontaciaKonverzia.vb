@@ -6,7 +6,7 @@ Imports DevExpress.Xpo.Helpers
 Imports System.Globalization
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 ''' <summary>
 ''' Jednorazova konverzia starej manualnej kontacie do aktualnej verzie.
 ''' </summary>

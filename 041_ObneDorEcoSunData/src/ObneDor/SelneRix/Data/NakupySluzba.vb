@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Data
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 Partial Public NotInheritable Class NakupySluzba
 
     Public Const PravoNarusit As String = "FENREVEL_NakupyNarusit"

@@ -5,7 +5,7 @@ Imports DevExpress.Xpo
 Imports Newtonsoft.Json
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
 ''' <summary>
 ''' Lazily loads the current user's print settings, one property per document kind, and keeps each

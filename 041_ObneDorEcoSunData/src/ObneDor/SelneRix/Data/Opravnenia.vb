@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Data
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 Public Class Opravnenia
     ''' <summary>
     ''' Brings the permission catalogue up to date. It registers every agenda for the current

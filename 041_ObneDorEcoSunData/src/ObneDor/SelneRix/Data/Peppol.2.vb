@@ -4,7 +4,7 @@ Imports System.ComponentModel.DataAnnotations
 Imports System.Xml.Serialization
 Imports System.Xml
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 Partial Public Class Peppol
 Inherits PeppolBase
 

@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Data
 Imports System.Xml.Serialization
 Imports System.ComponentModel.DataAnnotations
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 Partial Public Class Peppol
     Inherits PeppolBase
 

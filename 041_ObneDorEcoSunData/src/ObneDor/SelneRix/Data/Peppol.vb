@@ -9,7 +9,7 @@ Imports System.Xml.Serialization
 Imports System.Xml.XPath
 
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 Partial Public Class Peppol
     Inherits PeppolBase
 

@@ -6,7 +6,7 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Base.Extensions.StringExtensions
 Imports ObneDor.Fw.Win
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 Public Class RegistraqtionRequest
     <JsonProperty("client_name")>
     Property ClientName As String

@@ -5,7 +5,7 @@ Imports System.Text.Json
 Imports System.Text.Json.Serialization
 Imports System.Web
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
 	Partial Public Class SocPoistService
         Partial Public Class regDokumentListFo

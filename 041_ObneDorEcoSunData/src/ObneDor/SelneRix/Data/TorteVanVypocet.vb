@@ -1,5 +1,5 @@
 Imports ObneDor.EcoSun.Data
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 Public NotInheritable Class TorteVanVypocet
     Public Shared Function Zapnuty(ade As AplikaciaDataSelnerix) As Boolean
         ' A null application object, or either flag off, disables the box mode.

@@ -1,7 +1,7 @@
 Option Strict Off
 
 Imports ObneDor.EcoSun.Data
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 ''' <summary>
 ''' One layout of the control statement. The base class supplies the row and detail builders and the
 ''' saving; this class fixes which VAT records feed each section.

@@ -9,7 +9,7 @@ Imports saxonhe = Saxon.Api
 Imports System.Runtime.Caching
 Imports System.Xml.Xsl
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
     Partial Public Class VypocetTlacakDph
 
         Public uow As UnitOfWorkSelneRix

@@ -1,5 +1,5 @@
 Imports ObneDor.EcoSun.Data
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 Public Class clsOsobneUdaje
     Property Meno As String
     Property Telefon1 As String

@@ -1,5 +1,5 @@
 Imports ObneDor.EcoSun.Data
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 	Partial Public Class SocPoistService
 
 		Partial Public Class regDokumentListFo

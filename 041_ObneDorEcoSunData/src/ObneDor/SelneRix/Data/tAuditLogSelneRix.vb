@@ -3,7 +3,7 @@ Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 ''' <summary>
 ''' Audit log for SelneRix application
 ''' </summary>

@@ -4,7 +4,7 @@ Imports ObneDor.Fw.Base
 Imports DevExpress.XtraEditors.DXErrorProvider
 Imports ObneDor.SelneRix.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
 #Region " tBankovyDokladPolValidator "
 ''' -----------------------------------------------------------------------------

@@ -5,7 +5,7 @@ Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
 <Aplikacia(CType(15, eAplikaciaTyp)),
  MapInheritance(MapInheritanceType.ParentTable),

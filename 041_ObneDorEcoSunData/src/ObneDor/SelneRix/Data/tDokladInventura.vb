@@ -5,7 +5,7 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
 <Aplikacia(eAplikaciaTyp.Inventura)>
 <NazovTabulky("Inventúrny doklad","Inventúrne doklady")>

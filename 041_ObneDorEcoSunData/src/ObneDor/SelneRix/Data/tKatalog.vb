@@ -5,7 +5,7 @@ Imports DevExpress.XtraRichEdit
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
 Partial Public Class tKatalog
     Inherits XpoSelneRixStav

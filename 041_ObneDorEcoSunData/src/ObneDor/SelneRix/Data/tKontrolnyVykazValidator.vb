@@ -6,7 +6,7 @@ Imports DevExpress.XtraEditors
 Imports System
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 Public Class tKontrolnyVykazValidator : Inherits ValidatorBase
 
 #Region "Init"

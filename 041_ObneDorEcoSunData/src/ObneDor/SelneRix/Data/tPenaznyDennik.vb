@@ -3,7 +3,7 @@ Imports System.Linq.Expressions
 Imports DevExpress.Xpo
 Imports ObneDor.SelneRix.Base
 Imports ObneDor.Fw.Data
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
 Partial Public Class tPenaznyDennik
     Inherits XpoSelneRixRocna

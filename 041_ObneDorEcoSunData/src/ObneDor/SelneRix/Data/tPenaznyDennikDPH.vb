@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Data
 Imports System.Linq.Expressions
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Data
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 ''' <summary>
 ''' One VAT rate of a cash-book entry, seen as an iPolDPH line. It holds no amounts of its own: each
 ''' per-rate member reads and writes the entry's column for the rate chosen by Typ. Dennik and Typ

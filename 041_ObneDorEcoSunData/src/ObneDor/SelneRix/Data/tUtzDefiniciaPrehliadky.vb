@@ -4,7 +4,7 @@ Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
 ''' <summary>
 ''' One inspection schedule entry: a definition, an Interval with its Mierka, and the device or

@@ -4,7 +4,7 @@ Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 <Aplikacia(CType(22, eAplikaciaTyp)),
  NazovTabulky("Kontajner", "Kontajnery"), TypTabulky(CType(0, TypTabulkyAttribute.Ciselnik))>
 Public Class tUtzKontajner

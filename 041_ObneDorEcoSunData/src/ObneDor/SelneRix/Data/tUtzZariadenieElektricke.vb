@@ -4,7 +4,7 @@ Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 ''' <summary>
 ''' Electrical equipment record. It shares the inspection flags and the stored fitness flag of the
 ''' gas and pressure classes.

@@ -4,7 +4,7 @@ Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 ''' <summary>
 ''' Gas equipment record. The inspection flags below are computed from Prehliadky. VyhovujePrevadzke
 ''' is the only fitness flag that is stored.

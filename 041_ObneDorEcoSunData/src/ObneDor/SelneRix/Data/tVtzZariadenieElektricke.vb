@@ -5,7 +5,7 @@ Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 ''' <summary>
 ''' Persistent XPO record for one piece of electrical equipment. Inspections, pictures, inspection
 ''' definitions and item lists hang off it through the associations below, and OnSaving derives the

@@ -9,7 +9,7 @@ Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 <Aplikacia(eAplikaciaTyp.RozvadzacoveSkrine), NazovTabulky("Rozvádzač", "Rozvádzače", DefinovatVazbuProNavrhDlacidiek:=False), TypTabulky(TypTabulkyAttribute.Ciselnik.Ano), Persistent>
     <System.Diagnostics.CodeAnalysis.SuppressMessage("Microsoft.Design", "CA1063:ImplementIDisposableCorrectly")>
     Partial Public Class tVtzZariadenieRozvadzaca

@@ -5,7 +5,7 @@ Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 <Aplikacia(eAplikaciaTyp.SelneRix)>
 <TypTabulkyAttribute(TypTabulkyAttribute.Ciselnik.govern)> <NazovTabulky("WFS úkon", "WFS úkony")>
 Public Class tWfsUkon
