@@ -3,7 +3,7 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
 <Aplikacia(eAplikaciaTyp.Win)>
-<TypTabulky(TypTabulkyAttribute.Ciselnik)>
+<TypTabulky(TypTabulkyAttribute.Ciselnik.Ciselnik)>
 <NazovTabulky("Kategória na CP", "Kategórie na CP")>
 Public Class tKategoriaPolCP
     Inherits XpoEcoSun

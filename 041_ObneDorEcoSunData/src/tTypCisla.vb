@@ -8,7 +8,7 @@ Imports ObneDor.Fw.Data
 ''' System lookup table of number types. TypID is declared as the key property for import, so
 ''' rows are matched by TypID rather than by the object key.
 ''' </summary>
-<Aplikacia(eAplikaciaTyp.EcoSun), TypTabulky(TypTabulkyAttribute.Ciselnik.Systemova), KeyPropertyForImport({NameOf(TypID)}), NazovTabulky("Typ čísla", "Typy čísel")>
+<Aplikacia(eAplikaciaTyp.EcoSun), TypTabulky(TypTabulkyAttribute.Ciselnik.Systemova), KeyPropertyForImport({NameOf(tTypCisla.TypID)}), NazovTabulky("Typ čísla", "Typy čísel")>
 Public Class tTypCisla
     Inherits XpoEcoSun
     Implements iPoradie

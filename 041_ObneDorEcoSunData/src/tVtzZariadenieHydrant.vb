@@ -11,7 +11,7 @@ Imports ObneDor.Fw.Data
 ''' </summary>
 <Aplikacia(Fw.Base.eAplikaciaTyp.vrsEcoSunCiselniky)>
 <NazovTabulky("Hydrant", "Hydranty")>
-<TypTabulky(ciselnik:=TypTabulkyAttribute.Ciselnik.Ciselnik)>
+<TypTabulky(TypTabulkyAttribute.Ciselnik.Ciselnik)>
 <Persistent>
 Public Class tVtzZariadenieHydrant
     Inherits tZariadenie

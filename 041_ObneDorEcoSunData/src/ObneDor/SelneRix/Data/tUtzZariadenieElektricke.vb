@@ -11,7 +11,7 @@ Namespace Global.ObneDor.EcoSun.Data
 ''' </summary>
 <Aplikacia(eAplikaciaTyp.UTZ)> <NazovTabulky("Elektrické zariadenie UTZ", "Elektrické zariadenia UTZ")> <TypTabulky(TypTabulkyAttribute.Ciselnik.rSvetPrevadzka)> _
 Public Class tUtzZariadenieElektricke
-    Inherits ObneDor.SelneRix.Data.tZariadenie
+    Inherits tZariadenie
 
     <NonPersistent()> Public Shared EditForm As Type
     <NonPersistent()> Public Shared GridForm As Type

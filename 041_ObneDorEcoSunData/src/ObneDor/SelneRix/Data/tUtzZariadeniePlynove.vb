@@ -11,7 +11,7 @@ Namespace Global.ObneDor.EcoSun.Data
 ''' </summary>
 <Aplikacia(eAplikaciaTyp.UTZ)> <NazovTabulky("Plynové zariadenie UTZ", "Plynové zariadenia UTZ")> <TypTabulky(TypTabulkyAttribute.Ciselnik.rSvetPrevadzka)>
 Public Class tUtzZariadeniePlynove
-    Inherits ObneDor.SelneRix.Data.tZariadenie
+    Inherits tZariadenie
 
     <NonPersistent()> Public Shared EditForm As Type
     <NonPersistent()> Public Shared GridForm As Type

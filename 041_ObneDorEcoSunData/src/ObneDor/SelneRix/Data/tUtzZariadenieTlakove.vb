@@ -10,7 +10,7 @@ Namespace Global.ObneDor.EcoSun.Data
 ''' </summary>
 <Aplikacia(eAplikaciaTyp.UTZ)> <NazovTabulky("Tlakové zariadenie UTZ", "Tlakové zariadenia UTZ")> <TypTabulky(TypTabulkyAttribute.Ciselnik.rSvetPrevadzka)>
 Public Class tUtzZariadenieTlakove
-    Inherits ObneDor.SelneRix.Data.tZariadenie
+    Inherits tZariadenie
 
     <NonPersistent()> Public Shared EditForm As Type
     <NonPersistent()> Public Shared GridForm As Type
