@@ -8,7 +8,6 @@ Namespace Global.ObneDor.EcoSun.Data
 
   Partial Public Class InicializaciaPam
 
-    Private uow As UnitOfWorkSelneRix
 
     Public Shared Sub KontrolaZaklPlanKalendara(ByVal lUow As UnitOfWorkSelneRix, Optional in_Zaciatok As Date = Nothing, Optional in_Koniec As Date = Nothing)
       Dim lZaklPlanKal As tPlanovacieKalendare
