@@ -163,7 +163,7 @@ Public Class tCisDefSkoleniaDruhValidator
     Inherits ValidacnePravidlo
 
     Public Sub New()
-      PropertyName() = NameOf(tCisDefSkoleniaDruh.DruhSkolenia) & "!"
+      PropertyName = NameOf(tCisDefSkoleniaDruh.DruhSkolenia) & "!"
     End Sub
 
     Public Overrides Sub NastavDefaultChybu()

@@ -151,7 +151,7 @@ Public Class tCisDefSkoleniaSkupinaValidator
     Inherits ValidacnePravidlo
 
     Public Sub New()
-      PropertyName() = NameOf(tCisDefSkoleniaSkupina.Kod)
+      PropertyName = NameOf(tCisDefSkoleniaSkupina.Kod)
     End Sub
 
     Public Overrides Sub NastavDefaultChybu()

@@ -220,7 +220,7 @@ Public Class tCisDefiniciaSkoleniaValidator
     Inherits ValidacnePravidlo
 
     Public Sub New()
-      PropertyName() = NameOf(tCisDefiniciaSkolenia.Nazov)
+      PropertyName = NameOf(tCisDefiniciaSkolenia.Nazov)
     End Sub
 
     Public Overrides Sub NastavDefaultChybu()

@@ -5,7 +5,7 @@ Imports DevExpress.Data.Filtering
 Imports ObneDor.Fw.Base
 
 Namespace Global.ObneDor.EcoSun.Data
-Partial Public Class DataSpolfunSelneRix
+Partial Public Class DataSpolfunEcoSun
 
     Public Shared Function DajCriteriaAnalytUcet() As CriteriaOperator
         Return CriteriaOperator.Parse("(isnull(Neplatny) OR Neplatny = False)")

@@ -12,17 +12,7 @@ Imports DevExpress.Data.Filtering
 Imports ObneDor.SelneRix.Data.Extensions
 
 Namespace Global.ObneDor.EcoSun.Data
-    Partial Public Class DataSpolfunSelneRix
-        Private Const constTerminalOrgId As String = "PT"
-        Private Const constTerminalOrgNazov As String = "Platobný terminál"
-        Private Const constHotovostOrgId As String = "HOT"
-        Private Const constHotovostOrgNazov As String = "Hotovosť banka"
-        Private Const constPoukazkaOrgId As String = "DP"
-        Private Const constPoukazkaOrgNazov As String = "Poukážky"
-        Private Const constKuponOrgId As String = "KUP"
-        Private Const constKuponOrgNazov As String = "Kupón"
-        Private Const constGastroListokOrgId As String = "GL"
-        Private Const constGastroListokOrgNazov As String = "Gastro lístok"
+    Partial Public Class DataSpolfunEcoSun
 
         ''' <summary>Skonvertovanie kľúčov z tabuľky dph do novo zavedených stĺpcov DphVykazKV...</summary>
         Public Shared Sub SkonvertujDphVykazKV(oAplikaciaData As AplikaciaData)
