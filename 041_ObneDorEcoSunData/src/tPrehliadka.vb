@@ -1522,7 +1522,7 @@ Public Class tPrehliadka
 
         ' In every mode except Povinne_pri_vytvarani, a done inspection gets its Vykonal user
         ' resolved at save time.
-        If Me.Dokoncene AndAlso (DirectCast(Me.oAplikaciaData, AplikaciaDataEcosun)).Nastavenia.Global.SposobVykonavaniaPrehliadok <> AplikaciaDataEcosun.enumSposobVykonavaniaPrehliadok.Povinne_pri_vytvarani Then
+        If Me.Dokoncene AndAlso (DirectCast(Me.oAplikaciaData, AplikaciaDataEcosun)).Nastavenia.Global.SposobVykonavaniaPrehliadok <> enumSposobVykonavaniaPrehliadok.Povinne_pri_vytvarani Then
             Dim uzivatel As tUzivatel = Nothing
             ' The user is looked up by the performing person's first and last name. A name
             ' match is the only link used here, so two users with the same name resolve to
@@ -1631,7 +1631,7 @@ Public Class tPrehliadka
     ''' mode. With Vykonal cleared, the person stays as it was.
     ''' </summary>
     Public Sub ZmenVykonalOsoba()
-        If (DirectCast(Me.oAplikaciaData, AplikaciaDataEcosun)).Nastavenia.Global.SposobVykonavaniaPrehliadok <> AplikaciaDataEcosun.enumSposobVykonavaniaPrehliadok.Povinne_pri_vytvarani Then Return
+        If (DirectCast(Me.oAplikaciaData, AplikaciaDataEcosun)).Nastavenia.Global.SposobVykonavaniaPrehliadok <> enumSposobVykonavaniaPrehliadok.Povinne_pri_vytvarani Then Return
 
         If Not Me.Vykonal Is Nothing Then Me.VykonalOsoba = AplikaciaDataEcosun.AktualnaOsobaFromUnit(Me.Vykonal, Me.Session, Nothing)
     End Sub

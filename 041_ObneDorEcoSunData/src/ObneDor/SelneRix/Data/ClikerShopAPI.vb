@@ -128,7 +128,7 @@ Public Class ClikerShopAPI
         }
         ' Disposing the writer flushes its buffered output into ms before the rewind.
         ' XmlWriter.Create leaves ms open by default, so it is still readable afterwards.
-        Using xmlWriter = XmlWriter.Create(ms, xmlSettings)
+        Using xmlWriter = System.Xml.XmlWriter.Create(ms, xmlSettings)
             doc.Save(xmlWriter)
         End Using
         ' Rewind so the zip entry is read from the first byte rather than the end of the written

@@ -51,6 +51,19 @@ Namespace Global.ObneDor.EcoSun.Data
 
         End Sub
 
+        ' The extension keeps no per-method or per-service data: it only remembers the original stream.
+        Public Overrides Function GetInitializer(ByVal methodInfo As LogicalMethodInfo, ByVal attribute As SoapExtensionAttribute) As Object
+            Return Nothing
+        End Function
+
+        Public Overrides Function GetInitializer(ByVal serviceType As Type) As Object
+            Return Nothing
+        End Function
+
+        Public Overrides Sub Initialize(ByVal initializer As Object)
+
+        End Sub
+
     #End Region
 
     End Class

@@ -12,8 +12,6 @@ Imports System.Xml.Xsl
 Namespace Global.ObneDor.EcoSun.Data
     Partial Public Class VypocetTlacakDph
 
-        Public uow As UnitOfWorkSelneRix
-        Public prehladDokladovCollection As Fw.Data.XPCollectionSunDisplay
 
         ''' <summary>
         ''' generuje výstupnú kolekciu

@@ -7,13 +7,6 @@ Imports ObneDor.Fw.Data
 
 Namespace Global.ObneDor.EcoSun.Data
 Partial Public Class VypocetTlacakSaldo
-    Public uow As UnitOfWorkSelneRix
-    Public prehladDokladovCollection As ObneDor.Fw.Data.XPCollectionSunDisplay
-
-    ''' <summary>
-    ''' This marker in the chosen types stands for "no type", so it must not equal a real type name.
-    ''' </summary>
-    Public Const prazdny_typ_dokladu As String = "bez typu"
 
     ''' <summary>
     ''' Vyplni kolekciu prehladDokladovCollection zaznamami, ktore zodpovedaju zadanym kriteriam pre kategoriu "Zalohy".

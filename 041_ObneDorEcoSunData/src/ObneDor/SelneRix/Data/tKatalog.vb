@@ -10,9 +10,6 @@ Namespace Global.ObneDor.EcoSun.Data
 Partial Public Class tKatalog
     Inherits XpoSelneRixStav
 
-    <NonPersistent>
-    Public PoUlozeniKataloguOznacitXTietoMojeKarty As List(Of Guid)
-    Private zoznamKariet As List(Of tKarta)
 
     ''' <summary>
     ''' When AZ is on and the EvidovatPrecenenenieNaMoSkladoch setting holds a Boolean True, this
