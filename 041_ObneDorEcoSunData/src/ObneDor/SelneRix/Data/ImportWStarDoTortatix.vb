@@ -366,7 +366,7 @@ Public Class ImportWStarDoTortatix
             vPocetChybnych = 0
             ' Persons, tasks and cases resolve their organization the same two ways, IČO first and
             ' then name among organizations without IČO.
-            vVysledok = Me.ImportCiselnik(GetType(tOrganizacia), "Nazov", CriteriaOperator.Parse($"IsNullOrEmpty({tOrganizacia.Property.ICO})"), True, vPocetChybnych)
+            vVysledok = Me.ImportCiselnik(GetType(tOrganizacia), "Nazov", CriteriaOperator.Parse($"IsNullOrEmpty({NameOf(tOrganizacia.ICO)})"), True, vPocetChybnych)
             pOdpoved = $"Zlyhal import organizácií podľa názvu! (chybných: {vPocetChybnych})"
         End If
 
@@ -385,14 +385,14 @@ Public Class ImportWStarDoTortatix
             ' Cases and tasks are keyed by Oid and never updated, so only those missing in the
             ' target are created. Parent links between cases and between tasks are set in the
             ' second round, once all of them exist.
-            vVysledok = Me.ImportCiselnik(GetType(tPripad), tPripad.Property.Oid, Nothing, False, vPocetChybnych)
+            vVysledok = Me.ImportCiselnik(GetType(tPripad), NameOf(tPripad.Oid), Nothing, False, vPocetChybnych)
             pOdpoved = $"Zlyhal import prípadov! (chybných: {vPocetChybnych})"
         End If
 
         'HINT: Úlohy
         If vVysledok Then
             vPocetChybnych = 0
-            vVysledok = Me.ImportCiselnik(GetType(tUloha), tUloha.Property.Oid, Nothing, False, vPocetChybnych)
+            vVysledok = Me.ImportCiselnik(GetType(tUloha), NameOf(tUloha.Oid), Nothing, False, vPocetChybnych)
             pOdpoved = $"Zlyhal import úloh! (chybných: {vPocetChybnych})"
         End If
 
@@ -438,7 +438,7 @@ Public Class ImportWStarDoTortatix
         Dim vZdrojUow As UnitOfWorkSelneRix = Me.VratNoveZdrojUow
         Dim vCielUow As UnitOfWorkSelneRix = Me.VratNoveCielUow
 
-        Dim vVyraz As CriteriaOperator = CriteriaOperator.Parse($"{tPriloha.Property.VolnyDokument} = ?", True)
+        Dim vVyraz As CriteriaOperator = CriteriaOperator.Parse($"{NameOf(tPriloha.VolnyDokument)} = ?", True)
         Dim vZdrojCollection As XPCollectionSun = New XPCollectionSun(vZdrojUow, GetType(tPriloha), vVyraz)
         Dim vZdrojObjekt As tPriloha
         Dim vCielObjekt As tPriloha
@@ -482,7 +482,7 @@ Public Class ImportWStarDoTortatix
 
         ' The loop runs over target tasks tagged "WS-N". The source unit of work is used only for
         ' lookups by Oid.
-        Dim vZdrojCollection As XPCollectionSun = New XPCollectionSun(vCielUow, GetType(tUloha), CriteriaOperator.Parse($"{tObject.Property.Tag1} = ?", "WS-N"))
+        Dim vZdrojCollection As XPCollectionSun = New XPCollectionSun(vCielUow, GetType(tUloha), CriteriaOperator.Parse($"{NameOf(tUloha.Tag1)} = ?", "WS-N"))
         Dim vZdrojUloha As tUloha
         Dim vCielUloha As tUloha
         Dim vIndex As Integer
@@ -527,7 +527,7 @@ Public Class ImportWStarDoTortatix
         Dim vZdrojUow As UnitOfWorkSelneRix = Me.VratNoveZdrojUow
         Dim vCielUow As UnitOfWorkSelneRix = Me.VratNoveCielUow
 
-        Dim vZdrojCollection As XPCollectionSun = New XPCollectionSun(vCielUow, GetType(tPripad), CriteriaOperator.Parse($"{tObject.Property.Tag1} = ?", "WS-N"))
+        Dim vZdrojCollection As XPCollectionSun = New XPCollectionSun(vCielUow, GetType(tPripad), CriteriaOperator.Parse($"{NameOf(tUloha.Tag1)} = ?", "WS-N"))
         Dim vZdrojPripad As tPripad
         Dim vCielPripad As tPripad
         Dim vIndex As Integer
@@ -571,7 +571,7 @@ Public Class ImportWStarDoTortatix
         ' Only organizations tagged "WS-N" with a stored source Oid are handled. Organizations
         ' tagged "WS-A" keep their main person as is.
         Dim vZdrojCollection As XPCollectionSun = New XPCollectionSun(vCielUow, GetType(tOrganizacia),
-                                                                      CriteriaOperator.Parse($"(Not IsNullOrEmpty({tOrganizacia.Property.ServisnaSprava})) And ({tObject.Property.Tag1} = ?)", "WS-N"))
+                                                                      CriteriaOperator.Parse($"(Not IsNullOrEmpty({NameOf(tOrganizacia.ServisnaSprava)})) And ({NameOf(tUloha.Tag1)} = ?)", "WS-N"))
         Dim vZdrojOrganizacia As tOrganizacia
         Dim vCielOrganizacia As tOrganizacia
         Dim vCielOsoba As tOsoba
@@ -625,7 +625,7 @@ Public Class ImportWStarDoTortatix
     Private Sub ImportUzivatel(ByVal pZdroj As tUzivatel, ByVal pCiel As tUzivatel)
         ' The group is looked up only among records with JeSkupina set, so a user with the same
         ' login as a group is not taken.
-        If pZdroj.Skupina IsNot Nothing Then pCiel.Skupina = pCiel.Uow.FindObject(Of tUzivatelSkupina)(CriteriaOperator.Parse($"({tUzivatelBase.Property.LoginMeno} = ?) And ({tUzivatelBase.Property.JeSkupina} = ?)", pZdroj.Skupina.LoginMeno, 1))
+        If pZdroj.Skupina IsNot Nothing Then pCiel.Skupina = pCiel.Uow.FindObject(Of tUzivatelSkupina)(CriteriaOperator.Parse($"({NameOf(tUzivatelBase.LoginMeno)} = ?) And ({NameOf(tUzivatelBase.JeSkupina)} = ?)", pZdroj.Skupina.LoginMeno, 1))
     End Sub
 
 
@@ -634,7 +634,7 @@ Public Class ImportWStarDoTortatix
     '===================
 
     Private Sub ImportAnalytika(ByVal pZdroj As tUcetAnalytika, ByVal pCiel As tUcetAnalytika)
-        If pZdroj.Syntetika IsNot Nothing Then pCiel.Syntetika = pCiel.Uow.FindObject(Of tUcetSyntetika)(CriteriaOperator.Parse($"{tUcetSyntetika.Property.Ucet} = ?", pZdroj.Syntetika.Ucet))
+        If pZdroj.Syntetika IsNot Nothing Then pCiel.Syntetika = pCiel.Uow.FindObject(Of tUcetSyntetika)(CriteriaOperator.Parse($"{NameOf(tUcetSyntetika.Ucet)} = ?", pZdroj.Syntetika.Ucet))
     End Sub
 
 
@@ -643,8 +643,8 @@ Public Class ImportWStarDoTortatix
     '===================
 
     Private Sub ImportObce(ByVal pZdroj As tObce, ByVal pCiel As tObce)
-        If pZdroj.Okres IsNot Nothing Then pCiel.Okres = pCiel.Uow.FindObject(Of tOkres)(CriteriaOperator.Parse($"{tOkres.Property.Okres} = ?", pZdroj.Okres.Okres))
-        If pZdroj.Kraj IsNot Nothing Then pCiel.Kraj = pCiel.Uow.FindObject(Of tKraj)(CriteriaOperator.Parse($"{tKraj.Property.Kraj} = ?", pZdroj.Kraj.Kraj))
+        If pZdroj.Okres IsNot Nothing Then pCiel.Okres = pCiel.Uow.FindObject(Of tOkres)(CriteriaOperator.Parse($"{NameOf(tOkres.Okres)} = ?", pZdroj.Okres.Okres))
+        If pZdroj.Kraj IsNot Nothing Then pCiel.Kraj = pCiel.Uow.FindObject(Of tKraj)(CriteriaOperator.Parse($"{NameOf(tKraj.Kraj)} = ?", pZdroj.Kraj.Kraj))
     End Sub
 
 
@@ -659,9 +659,9 @@ Public Class ImportWStarDoTortatix
         pCiel.Tag1 = If(pNovyZaznam, "WS-N", "WS-A")
         pCiel.ServisnaSprava = pZdroj.Oid.ToString
 
-        If pZdroj.Ucet IsNot Nothing Then pCiel.Ucet = pCiel.Uow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse($"{tUcetAnalytika.Property.Ucet} = ?", pZdroj.Ucet.Ucet))
-        If pZdroj.SkupinaPartnerov IsNot Nothing Then pCiel.SkupinaPartnerov = pCiel.Uow.FindObject(Of tSkupinaPartnerov)(CriteriaOperator.Parse($"{tSkupinaPartnerov.Property.SkupOd} = ?", pZdroj.SkupinaPartnerov.SkupOd))
-        If pZdroj.Priradeny IsNot Nothing Then pCiel.Priradeny = pCiel.Uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse($"{tUzivatelBase.Property.LoginMeno} = ?", pZdroj.Priradeny.LoginMeno))
+        If pZdroj.Ucet IsNot Nothing Then pCiel.Ucet = pCiel.Uow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse($"{NameOf(tUcetAnalytika.Ucet)} = ?", pZdroj.Ucet.Ucet))
+        If pZdroj.SkupinaPartnerov IsNot Nothing Then pCiel.SkupinaPartnerov = pCiel.Uow.FindObject(Of tSkupinaPartnerov)(CriteriaOperator.Parse($"{NameOf(tSkupinaPartnerov.SkupOd)} = ?", pZdroj.SkupinaPartnerov.SkupOd))
+        If pZdroj.Priradeny IsNot Nothing Then pCiel.Priradeny = pCiel.Uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse($"{NameOf(tUzivatelBase.LoginMeno)} = ?", pZdroj.Priradeny.LoginMeno))
 
         Me.ImportOrganizaciaAdresy(pZdroj, pCiel)
         ' Branches are created before contacts so that ImportOrganizaciaKontakty can find a new
@@ -686,7 +686,7 @@ Public Class ImportWStarDoTortatix
             vCielAdresa.Oid = vZdrojAdresa.Oid
             vCielAdresa.Organizacia = pCiel
 
-            If vZdrojAdresa.Stat IsNot Nothing Then vCielAdresa.Stat = pCiel.Uow.FindObject(Of tStat)(CriteriaOperator.Parse($"{tStat.Property.Stat} = ?", vZdrojAdresa.Stat.Stat))
+            If vZdrojAdresa.Stat IsNot Nothing Then vCielAdresa.Stat = pCiel.Uow.FindObject(Of tStat)(CriteriaOperator.Parse($"{NameOf(tStat.Stat)} = ?", vZdrojAdresa.Stat.Stat))
 
             ' Postal and billing pointers are set only from addresses created here, and only when
             ' the target has none. The comparison is by reference within the source unit of work.
@@ -757,10 +757,10 @@ Public Class ImportWStarDoTortatix
             vCielKontakt.Oid = vZdrojKontakt.Oid
             vCielKontakt.Organizacia = pCiel
 
-            If vZdrojKontakt.TypCisla IsNot Nothing Then vCielKontakt.TypCisla = pCiel.Uow.FindObject(Of tTypCisla)(CriteriaOperator.Parse($"{tTypCisla.Property.TypID} = ?", vZdrojKontakt.TypCisla.TypID))
+            If vZdrojKontakt.TypCisla IsNot Nothing Then vCielKontakt.TypCisla = pCiel.Uow.FindObject(Of tTypCisla)(CriteriaOperator.Parse($"{NameOf(tTypCisla.TypID)} = ?", vZdrojKontakt.TypCisla.TypID))
             ' InTransaction lets the lookup see branches created earlier in this unit of work but
             ' not yet committed.
-            If vZdrojKontakt.Prevadzka IsNot Nothing Then vCielKontakt.Prevadzka = pCiel.Uow.FindObject(Of tPrevadzka)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{tPrevadzka.Property.IdPrevadzky} = ?", vZdrojKontakt.Prevadzka.IdPrevadzky))
+            If vZdrojKontakt.Prevadzka IsNot Nothing Then vCielKontakt.Prevadzka = pCiel.Uow.FindObject(Of tPrevadzka)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{NameOf(tPrevadzka.IdPrevadzky)} = ?", vZdrojKontakt.Prevadzka.IdPrevadzky))
 
             'HINT: nastav aj ich pointre v organizumacii
             If pZdroj.Telefon Is vZdrojKontakt AndAlso pCiel.Telefon Is Nothing Then pCiel.Telefon = vCielKontakt
@@ -836,8 +836,8 @@ Public Class ImportWStarDoTortatix
             pCiel.Organizacia = Nothing
 
             'CASE: tolerovanie servisnych sprav
-            If pZdroj.Organizacia.ICO.IsNotEmpty Then pCiel.Organizacia = pCiel.Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse($"{tOrganizacia.Property.ICO} = ?", pZdroj.Organizacia.ICO))
-            If pCiel.Organizacia Is Nothing Then pCiel.Organizacia = pCiel.Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse($"({tOrganizacia.Property.Nazov} = ?) And (IsNullOrEmpty({tOrganizacia.Property.ICO}))", pZdroj.Organizacia.Nazov))
+            If pZdroj.Organizacia.ICO.IsNotEmpty Then pCiel.Organizacia = pCiel.Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse($"{NameOf(tOrganizacia.ICO)} = ?", pZdroj.Organizacia.ICO))
+            If pCiel.Organizacia Is Nothing Then pCiel.Organizacia = pCiel.Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse($"({NameOf(tOrganizacia.Nazov)} = ?) And (IsNullOrEmpty({NameOf(tOrganizacia.ICO)}))", pZdroj.Organizacia.Nazov))
         End If
 
         'HINT: organizacia - prevadzka
@@ -852,9 +852,9 @@ Public Class ImportWStarDoTortatix
             Next
         End If
 
-        If pZdroj.Titul IsNot Nothing Then pCiel.Titul = pCiel.Uow.FindObject(Of tTitul)(CriteriaOperator.Parse($"{tTitul.Property.Titul} = ?", pZdroj.Titul.Titul))
-        If pZdroj.TitulZa IsNot Nothing Then pCiel.TitulZa = pCiel.Uow.FindObject(Of tTitulZa)(CriteriaOperator.Parse($"{tTitulZa.Property.TitulZa} = ?", pZdroj.TitulZa.TitulZa))
-        If pZdroj.Oslovenie IsNot Nothing Then pCiel.Oslovenie = pCiel.Uow.FindObject(Of tOslovenie)(CriteriaOperator.Parse($"{tOslovenie.Property.Oslovenie} = ?", pZdroj.Oslovenie.Oslovenie))
+        If pZdroj.Titul IsNot Nothing Then pCiel.Titul = pCiel.Uow.FindObject(Of tTitul)(CriteriaOperator.Parse($"{NameOf(tTitul.Titul)} = ?", pZdroj.Titul.Titul))
+        If pZdroj.TitulZa IsNot Nothing Then pCiel.TitulZa = pCiel.Uow.FindObject(Of tTitulZa)(CriteriaOperator.Parse($"{NameOf(tTitulZa.TitulZa)} = ?", pZdroj.TitulZa.TitulZa))
+        If pZdroj.Oslovenie IsNot Nothing Then pCiel.Oslovenie = pCiel.Uow.FindObject(Of tOslovenie)(CriteriaOperator.Parse($"{NameOf(tOslovenie.Oslovenie)} = ?", pZdroj.Oslovenie.Oslovenie))
 
         Me.ImportOsobaKontakty(pZdroj, pCiel)
         Me.ImportOsobaPrilohy(pZdroj, pCiel)
@@ -875,8 +875,8 @@ Public Class ImportWStarDoTortatix
             vCielKontakt.Oid = vZdrojKontakt.Oid
             vCielKontakt.Osoba = pCiel
 
-            If vZdrojKontakt.TypCisla IsNot Nothing Then vCielKontakt.TypCisla = pCiel.Uow.FindObject(Of tTypCisla)(CriteriaOperator.Parse($"{tTypCisla.Property.TypID} = ?", vZdrojKontakt.TypCisla.TypID))
-            If vZdrojKontakt.Prevadzka IsNot Nothing Then vCielKontakt.Prevadzka = pCiel.Uow.FindObject(Of tPrevadzka)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{tPrevadzka.Property.IdPrevadzky} = ?", vZdrojKontakt.Prevadzka.IdPrevadzky))
+            If vZdrojKontakt.TypCisla IsNot Nothing Then vCielKontakt.TypCisla = pCiel.Uow.FindObject(Of tTypCisla)(CriteriaOperator.Parse($"{NameOf(tTypCisla.TypID)} = ?", vZdrojKontakt.TypCisla.TypID))
+            If vZdrojKontakt.Prevadzka IsNot Nothing Then vCielKontakt.Prevadzka = pCiel.Uow.FindObject(Of tPrevadzka)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{NameOf(tPrevadzka.IdPrevadzky)} = ?", vZdrojKontakt.Prevadzka.IdPrevadzky))
         Next
     End Sub
 
@@ -925,14 +925,14 @@ Public Class ImportWStarDoTortatix
             pCiel.Organizacia = Nothing
 
             'CASE: tolerovanie servisnych sprav
-            If pZdroj.Organizacia.ICO.IsNotEmpty Then pCiel.Organizacia = pCiel.Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse($"{tOrganizacia.Property.ICO} = ?", pZdroj.Organizacia.ICO))
-            If pCiel.Organizacia Is Nothing Then pCiel.Organizacia = pCiel.Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse($"({tOrganizacia.Property.Nazov} = ?) And (IsNullOrEmpty({tOrganizacia.Property.ICO}))", pZdroj.Organizacia.Nazov))
+            If pZdroj.Organizacia.ICO.IsNotEmpty Then pCiel.Organizacia = pCiel.Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse($"{NameOf(tOrganizacia.ICO)} = ?", pZdroj.Organizacia.ICO))
+            If pCiel.Organizacia Is Nothing Then pCiel.Organizacia = pCiel.Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse($"({NameOf(tOrganizacia.Nazov)} = ?) And (IsNullOrEmpty({NameOf(tOrganizacia.ICO)}))", pZdroj.Organizacia.Nazov))
         End If
 
-        If pZdroj.Zadal IsNot Nothing Then pCiel.Zadal = pCiel.Uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse($"{tUzivatelBase.Property.LoginMeno} = ?", pZdroj.Zadal.LoginMeno))
-        If pZdroj.Zodpovedny IsNot Nothing Then pCiel.Zodpovedny = pCiel.Uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse($"{tUzivatelBase.Property.LoginMeno} = ?", pZdroj.Zodpovedny.LoginMeno))
-        If pZdroj.Vykonal IsNot Nothing Then pCiel.Vykonal = pCiel.Uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse($"{tUzivatelBase.Property.LoginMeno} = ?", pZdroj.Vykonal.LoginMeno))
-        If pZdroj.Aktivita IsNot Nothing Then pCiel.Aktivita = pCiel.Uow.FindObject(Of tTypAktivity)(CriteriaOperator.Parse($"{tTypAktivity.Property.Nazov} = ?", pZdroj.Aktivita.Nazov))
+        If pZdroj.Zadal IsNot Nothing Then pCiel.Zadal = pCiel.Uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse($"{NameOf(tUzivatelBase.LoginMeno)} = ?", pZdroj.Zadal.LoginMeno))
+        If pZdroj.Zodpovedny IsNot Nothing Then pCiel.Zodpovedny = pCiel.Uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse($"{NameOf(tUzivatelBase.LoginMeno)} = ?", pZdroj.Zodpovedny.LoginMeno))
+        If pZdroj.Vykonal IsNot Nothing Then pCiel.Vykonal = pCiel.Uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse($"{NameOf(tUzivatelBase.LoginMeno)} = ?", pZdroj.Vykonal.LoginMeno))
+        If pZdroj.Aktivita IsNot Nothing Then pCiel.Aktivita = pCiel.Uow.FindObject(Of tTypAktivity)(CriteriaOperator.Parse($"{NameOf(tTypAktivity.Nazov)} = ?", pZdroj.Aktivita.Nazov))
         Me.ImportUlohaPrilohy(pZdroj, pCiel)
     End Sub
 
@@ -962,16 +962,16 @@ Public Class ImportWStarDoTortatix
             pCiel.Organizacia = Nothing
 
             'CASE: tolerovanie servisnych sprav
-            If pZdroj.Organizacia.ICO.IsNotEmpty Then pCiel.Organizacia = pCiel.Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse($"{tOrganizacia.Property.ICO} = ?", pZdroj.Organizacia.ICO))
-            If pCiel.Organizacia Is Nothing Then pCiel.Organizacia = pCiel.Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse($"({tOrganizacia.Property.Nazov} = ?) And (IsNullOrEmpty({tOrganizacia.Property.ICO}))", pZdroj.Organizacia.Nazov))
+            If pZdroj.Organizacia.ICO.IsNotEmpty Then pCiel.Organizacia = pCiel.Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse($"{NameOf(tOrganizacia.ICO)} = ?", pZdroj.Organizacia.ICO))
+            If pCiel.Organizacia Is Nothing Then pCiel.Organizacia = pCiel.Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse($"({NameOf(tOrganizacia.Nazov)} = ?) And (IsNullOrEmpty({NameOf(tOrganizacia.ICO)}))", pZdroj.Organizacia.Nazov))
         End If
 
-        If pZdroj.Stav IsNot Nothing Then pCiel.Stav = pCiel.Uow.FindObject(Of tStavPripadu)(CriteriaOperator.Parse($"{tStavPripadu.Property.Stav} = ?", pZdroj.Stav.Stav))
-        If pZdroj.Kategoria IsNot Nothing Then pCiel.Kategoria = pCiel.Uow.FindObject(Of tKategoriaPripadu)(CriteriaOperator.Parse($"{tKategoriaPripadu.Property.Nazov} = ?", pZdroj.Kategoria.Nazov))
+        If pZdroj.Stav IsNot Nothing Then pCiel.Stav = pCiel.Uow.FindObject(Of tStavPripadu)(CriteriaOperator.Parse($"{NameOf(tStavPripadu.Stav)} = ?", pZdroj.Stav.Stav))
+        If pZdroj.Kategoria IsNot Nothing Then pCiel.Kategoria = pCiel.Uow.FindObject(Of tKategoriaPripadu)(CriteriaOperator.Parse($"{NameOf(tKategoriaPripadu.Nazov)} = ?", pZdroj.Kategoria.Nazov))
         ' The subcategory is looked up by name alone, not within the category resolved above.
-        If pZdroj.PodKategoria IsNot Nothing Then pCiel.PodKategoria = pCiel.Uow.FindObject(Of tPodKategoriaPripadu)(CriteriaOperator.Parse($"{tPodKategoriaPripadu.Property.Nazov} = ?", pZdroj.PodKategoria.Nazov))
-        If pZdroj.Vytvoril IsNot Nothing Then pCiel.Vytvoril = pCiel.Uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse($"{tUzivatelBase.Property.LoginMeno} = ?", pZdroj.Vytvoril.LoginMeno))
-        If pZdroj.Zodpovedny IsNot Nothing Then pCiel.Zodpovedny = pCiel.Uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse($"{tUzivatelBase.Property.LoginMeno} = ?", pZdroj.Zodpovedny.LoginMeno))
+        If pZdroj.PodKategoria IsNot Nothing Then pCiel.PodKategoria = pCiel.Uow.FindObject(Of tPodKategoriaPripadu)(CriteriaOperator.Parse($"{NameOf(tPodKategoriaPripadu.Nazov)} = ?", pZdroj.PodKategoria.Nazov))
+        If pZdroj.Vytvoril IsNot Nothing Then pCiel.Vytvoril = pCiel.Uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse($"{NameOf(tUzivatelBase.LoginMeno)} = ?", pZdroj.Vytvoril.LoginMeno))
+        If pZdroj.Zodpovedny IsNot Nothing Then pCiel.Zodpovedny = pCiel.Uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse($"{NameOf(tUzivatelBase.LoginMeno)} = ?", pZdroj.Zodpovedny.LoginMeno))
         Me.ImportPripadPrilohy(pZdroj, pCiel)
     End Sub
 

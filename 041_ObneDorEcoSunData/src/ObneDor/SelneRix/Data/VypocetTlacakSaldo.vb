@@ -9,6 +9,11 @@ Namespace Global.ObneDor.EcoSun.Data
 Partial Public Class VypocetTlacakSaldo
 
     ''' <summary>
+    ''' This marker in the chosen types stands for "no type", so it must not equal a real type name.
+    ''' </summary>
+    Public Const prazdny_typ_dokladu As String = "bez typu"
+
+    ''' <summary>
     ''' Vyplni kolekciu prehladDokladovCollection zaznamami, ktore zodpovedaju zadanym kriteriam pre kategoriu "Zalohy".
     ''' </summary>
     ''' <param name="ADE">AplikaciaDataSelnerix</param>
