@@ -94,8 +94,8 @@ Namespace Global.ObneDor.EcoSun.Data
             ' This sort order decides the numbering: date, journal code, document kind, document
             ' number, item.
             Dim XPCPohyb = New XPCollectionSun(Of Data.tPenaznyDennik)(Uow, Nothing, {New SortProperty(NameOf(Data.tPenaznyDennik.Datum), DevExpress.Xpo.DB.SortingDirection.Ascending),
-                                                                                       New SortProperty(NameOf(Data.tPenaznyDennik.DennikDoklad) & "." & NameOf(Data.tDenDoklad.AgendaDennik) & "." & NameOf(Data.tAgendaDennik.Kod), DevExpress.Xpo.DB.SortingDirection.Ascending),
-                                                                                       New SortProperty(NameOf(Data.tPenaznyDennik.DruhDokladu) & "." & NameOf(Data.tZmluva.Druh), DevExpress.Xpo.DB.SortingDirection.Ascending),
+                                                                                       New SortProperty(NameOf(Data.tPenaznyDennik.DennikDoklad) & "." & NameOf(Data.tPenaznyDennikDoklad.AgendaDennik) & "." & NameOf(Data.tAgendaPenaznyDennik.Kod), DevExpress.Xpo.DB.SortingDirection.Ascending),
+                                                                                       New SortProperty(NameOf(Data.tPenaznyDennik.DruhDokladu) & "." & NameOf(Data.tDruhUctDokladu.Druh), DevExpress.Xpo.DB.SortingDirection.Ascending),
                                                                                        New SortProperty(NameOf(Data.tPenaznyDennik.CisloDokladu), DevExpress.Xpo.DB.SortingDirection.Ascending),
                                                                                        New SortProperty(NameOf(Data.tPenaznyDennik.Polozka), DevExpress.Xpo.DB.SortingDirection.Ascending)})
             For Each Poh In XPCPohyb

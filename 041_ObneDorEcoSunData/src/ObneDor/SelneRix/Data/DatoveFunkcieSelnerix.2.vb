@@ -14,7 +14,7 @@ Imports System.Windows.Forms
 Imports DevExpress.XtraEditors.Controls
 
 Namespace Global.ObneDor.EcoSun.Data
-    Partial Public Class DatoveFunkcieSelnerix
+    Partial Public Class DatoveFunkcieEcosun
         ''' <summary>
         ''' Fills the fixed-asset kind catalogue (tDruhMajetok). Each entry is one PridajRiadok call
         ''' followed by two PridajVazbu calls: the first links the row to the tax depreciation-group

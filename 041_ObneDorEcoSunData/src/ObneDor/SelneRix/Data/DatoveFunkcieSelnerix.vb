@@ -15,7 +15,7 @@ Imports LinqToDB
 
 Namespace Global.ObneDor.EcoSun.Data
 
-    Partial Public Class DatoveFunkcieSelnerix
+    Partial Public Class DatoveFunkcieEcosun
 
 
         ''' <summary>

@@ -109,7 +109,7 @@ Public NotInheritable Class ManualnaKontaciaKonverzia
          [select].Operands.Add(New QueryOperand(nazovPrimehoKluca, "m", DBColumnType.Guid))
          [select].Operands.Add(New QueryOperand(nazovPoleHodnot, "m", DBColumnType.Guid))
          [select].Condition = New InOperator(New QueryOperand(nazovFiltraPoliaHodnot, "m", DBColumnType.Guid), klucoveHodnoty.Skip(Offset).Take(500).Select(Function(id) CType(New OperandValue(id), CriteriaOperator)).ToArray())
-         Dim result As SelectStatementResult = uow.DataLayer.SelectData([select])
+         Dim result As SelectedData = uow.DataLayer.SelectData([select])
          For Each row In result.ResultSet(0).Rows
             hodnotyPoli.Add(DajGuid(row.Values(0)), DajGuid(row.Values(1)))
          Next
