@@ -403,13 +403,13 @@ Partial Public Class tKatalog
             If richEditDocumentServer.Text.IsEmpty Then
                 Return String.Empty
             End If
-            Dim localDocument As API.Native.Document
+            Dim localDocument As DevExpress.XtraRichEdit.API.Native.Document
             localDocument = richEditDocumentServer.Document
             SpojRozdeleneParyUtf16(localDocument)
             For Each note In localDocument.Footnotes.Concat(localDocument.Endnotes)
                 ' Notes must be edited between BeginUpdate and EndUpdate; the Finally ensures the
                 ' note is always closed.
-                Dim noteDoc As API.Native.SubDocument = note.BeginUpdate()
+                Dim noteDoc As DevExpress.XtraRichEdit.API.Native.SubDocument = note.BeginUpdate()
                 Try
                     SpojRozdeleneParyUtf16(noteDoc)
                 Finally
@@ -427,7 +427,7 @@ Partial Public Class tKatalog
     End Function
 
 
-    Private Shared Sub SpojRozdeleneParyUtf16(dokument As API.Native.SubDocument)
+    Private Shared Sub SpojRozdeleneParyUtf16(dokument As DevExpress.XtraRichEdit.API.Native.SubDocument)
 
         Dim pozicieZablokovanePary As New List(Of Integer)
         Dim koniecPoslednejTextovejBunky As Integer = -1
@@ -467,7 +467,7 @@ Partial Public Class tKatalog
 
         ' 3.) aj do shapes
         For Each lTextShapes In dokument.Shapes
-            Dim lTextBox As API.Native.TextBox = lTextShapes.TextBox
+            Dim lTextBox As DevExpress.XtraRichEdit.API.Native.TextBox = lTextShapes.TextBox
             If lTextBox IsNot Nothing Then
                 SpojRozdeleneParyUtf16(lTextBox.Document)
             End If
