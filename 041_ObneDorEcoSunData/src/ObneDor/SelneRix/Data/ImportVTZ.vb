@@ -141,7 +141,7 @@ Public Class ImportVTZ
         ' NaplnLog is first called. It is rebuilt for each table so that users committed by
         ' earlier tables are included. ImportPriloh and ImportObrazkov rely on the instance left
         ' by the last table.
-        UzivatelCollection = New XPCollectionSun(euow, GetType(tUzivatel), True)
+        UzivatelCollection = New ObneDor.Fw.Data.XPCollectionSun(euow, GetType(tUzivatel), True)
 
         RaiseEvent ZmenaPreLog($"{TabulkaCiel.Name}", -1, pocet)
         For ii As Integer = 0 To pocet - 1
@@ -1112,7 +1112,7 @@ Public Class ImportVTZ
             Dim co As BelreZo.ObneDor.VTZ.Titul = o
             Dim cum As New tTitul(euow)
             cum.Oid = co.Oid
-            cum.Titul = co.Titul
+            cum.Titul = co.c
             NaplnLog(co, cum)
         ElseIf TabulkaCiel Is GetType(tTypCisla) Then
             Dim co As BelreZo.ObneDor.VTZ.TypCisla = o
@@ -1291,7 +1291,7 @@ Public Class ImportVTZ
     ''' Fills the organisation, then attaches its addresses and numbers, and commits. The code
     ''' lists, users and number types it refers to must already be in the target.
     ''' </summary>
-    Private Sub ImportOrganizacia(oo As Organizacia, oi As tOrganizacia)
+    Private Sub ImportOrganizacia(oo As BelreZo.ObneDor.VTZ.Organizacia, oi As tOrganizacia)
         oi.Oid = oo.Oid
         oi.Nazov = oo.Nazov
         oi.IdOrganizacie = oo.IdOrganizacie
