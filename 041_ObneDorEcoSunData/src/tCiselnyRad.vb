@@ -204,6 +204,11 @@ Public Class tCiselnyRad
 
 #End Region
 
+        Public ReadOnly Property OdDo As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("OdDo"))
+            End Get
+        End Property
     End Class
 
 End Class

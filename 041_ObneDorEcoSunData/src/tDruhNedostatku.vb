@@ -345,6 +345,35 @@ Public Class tDruhNedostatku
                 Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName(KategReviznejSpravyFieldName))
             End Get
         End Property
+        Public ReadOnly Property DruhUtz As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("DruhUtz"))
+            End Get
+        End Property
+
+        Public ReadOnly Property NapravneOpatrenie As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("NapravneOpatrenie"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Rozpor As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Rozpor"))
+            End Get
+        End Property
+
+        Public ReadOnly Property NormaCYREZA As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("NormaCYREZA"))
+            End Get
+        End Property
+
+        Public ReadOnly Property ClanokCYREZA As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("ClanokCYREZA"))
+            End Get
+        End Property
     End Class
 
 

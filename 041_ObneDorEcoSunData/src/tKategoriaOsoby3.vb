@@ -62,4 +62,27 @@ Public Class tKategoriaOsoby3
         End Get
     End Property
 
+
+    ' Field names for criteria, for the members the callers read through Fields.
+    Public Shared Shadows ReadOnly Property Fields As FieldsClass
+        Get
+            Return New FieldsClass()
+        End Get
+    End Property
+
+    Public Shadows Class FieldsClass
+        Inherits ObneDor.Fw.Data.XPObjectBase.FieldsClass
+
+        Public Sub New()
+        End Sub
+        Public Sub New(ByVal propertyName As String)
+            MyBase.New(propertyName)
+        End Sub
+
+        Public ReadOnly Property Nazov As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Nazov"))
+            End Get
+        End Property
+    End Class
 End Class

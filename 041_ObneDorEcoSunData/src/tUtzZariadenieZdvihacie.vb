@@ -193,4 +193,63 @@ Public Class tUtzZariadenieZdvihacie
         MyBase.OnSaving()
     End Sub
 
+
+    ' Field names for criteria, for the members the callers read through Fields.
+    Public Shared Shadows ReadOnly Property Fields As FieldsClass
+        Get
+            Return New FieldsClass()
+        End Get
+    End Property
+
+    Public Shadows Class FieldsClass
+        Inherits tZariadenie.FieldsClass
+
+        Public Sub New()
+        End Sub
+        Public Sub New(ByVal propertyName As String)
+            MyBase.New(propertyName)
+        End Sub
+
+        Public ReadOnly Property DruhPohonu As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("DruhPohonu"))
+            End Get
+        End Property
+
+        Public ReadOnly Property MenovitaRychlost As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("MenovitaRychlost"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Nosnost As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Nosnost"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Ovladanie As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Ovladanie"))
+            End Get
+        End Property
+
+        Public ReadOnly Property RozpatieVylozenie As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("RozpatieVylozenie"))
+            End Get
+        End Property
+
+        Public ReadOnly Property VyhovujePrevadzke As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("VyhovujePrevadzke"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Zdvih As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Zdvih"))
+            End Get
+        End Property
+    End Class
 End Class

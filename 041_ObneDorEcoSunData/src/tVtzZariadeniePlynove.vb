@@ -1111,6 +1111,35 @@ Public Class tVtzZariadeniePlynove
             End Get
         End Property
 
+        Public ReadOnly Property DruhZemnehoPlynu As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("DruhZemnehoPlynu"))
+            End Get
+        End Property
+
+        Public ReadOnly Property MernaHmotnost As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("MernaHmotnost"))
+            End Get
+        End Property
+
+        Public ReadOnly Property PrevadzkovyTlak As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("PrevadzkovyTlak"))
+            End Get
+        End Property
+
+        Public ReadOnly Property VybusnaKoncentracia As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("VybusnaKoncentracia"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Vyhrevnost As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Vyhrevnost"))
+            End Get
+        End Property
     End Class
 
 #End Region

@@ -446,6 +446,119 @@ Public Class tVtzZariadenieZdvihacie
         End Property
 
 
+        Public ReadOnly Property CisDruhPohonu As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("CisDruhPohonu"))
+            End Get
+        End Property
+
+        Public ReadOnly Property CisOvladanie As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("CisOvladanie"))
+            End Get
+        End Property
+
+        Public ReadOnly Property DruhTrakcieVozika As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("DruhTrakcieVozika"))
+            End Get
+        End Property
+
+        Public ReadOnly Property DruhVozika As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("DruhVozika"))
+            End Get
+        End Property
+
+        Public ReadOnly Property DvernyUzaver As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("DvernyUzaver"))
+            End Get
+        End Property
+
+        Public ReadOnly Property MaxVykonVozika As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("MaxVykonVozika"))
+            End Get
+        End Property
+
+        Public ReadOnly Property MeraciePristroje As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("MeraciePristroje"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Narazniky As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Narazniky"))
+            End Get
+        End Property
+
+        Public ReadOnly Property NosneProstriedky As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("NosneProstriedky"))
+            End Get
+        End Property
+
+        Public ReadOnly Property ObmedzovacRychlosti As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("ObmedzovacRychlosti"))
+            End Get
+        End Property
+
+        Public ReadOnly Property PalivoVozika As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("PalivoVozika"))
+            End Get
+        End Property
+
+        Public ReadOnly Property PocetStanicNakladisk As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("PocetStanicNakladisk"))
+            End Get
+        End Property
+
+        Public ReadOnly Property RozvodovaSustava As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("RozvodovaSustava"))
+            End Get
+        End Property
+
+        Public ReadOnly Property RychlostMacky As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("RychlostMacky"))
+            End Get
+        End Property
+
+        Public ReadOnly Property RychlostZdvihu As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("RychlostZdvihu"))
+            End Get
+        End Property
+
+        Public ReadOnly Property RychlostZeriava As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("RychlostZeriava"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Sachta As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Sachta"))
+            End Get
+        End Property
+
+        Public ReadOnly Property TypVozika As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("TypVozika"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Zachytavace As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Zachytavace"))
+            End Get
+        End Property
     End Class
 
 

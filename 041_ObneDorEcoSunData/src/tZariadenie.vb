@@ -2689,6 +2689,41 @@ Public Class tZariadenie : Inherits XpoEcoSun
                 Return New OperandProperty(GetNestedName(LogTextFieldName))
             End Get
         End Property
+        Public ReadOnly Property CelkovaCena As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("CelkovaCena"))
+            End Get
+        End Property
+
+        Public ReadOnly Property NezobrazovatCenu As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("NezobrazovatCenu"))
+            End Get
+        End Property
+
+        Public ReadOnly Property DruhTechnickehoParametra As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("DruhTechnickehoParametra"))
+            End Get
+        End Property
+
+        Public ReadOnly Property ObsluhaZariadenia As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("ObsluhaZariadenia"))
+            End Get
+        End Property
+
+        Public ReadOnly Property BezpecnostnePrislusenstva As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("BezpecnostnePrislusenstva"))
+            End Get
+        End Property
+
+        Public ReadOnly Property TechnickeParametre As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("TechnickeParametre"))
+            End Get
+        End Property
     End Class
 
     Public Shared ReadOnly Property Fields As FieldsClass
