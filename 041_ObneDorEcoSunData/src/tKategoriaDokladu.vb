@@ -84,6 +84,66 @@ Public Class tKategoriaDokladu
     Public Shared Function GetCriteriaKategorieDokladu(lTypPohybu As eTpoh, ltypKateg As eKategoriaDokladu) As DevExpress.Data.Filtering.CriteriaOperator
         Return CriteriaOperator.Parse(String.Format("{0}= ? and {1}= ?", NameOf(TypPohybu), NameOf(Kategoria)), lTypPohybu, ltypKateg)
     End Function
+
+    ' Field names for criteria, for the members the callers read through Fields. Kategoria1..6 name the
+    ' documents' category fields (eKategoriaDokladu.eK1..) that this class's rows fill (002 EditDokladStlpce).
+    Public Shared Shadows ReadOnly Property Fields As FieldsClass
+        Get
+            Return New FieldsClass()
+        End Get
+    End Property
+
+    Public Shadows Class FieldsClass
+        Inherits ObneDor.Fw.Data.XPObjectBase.FieldsClass
+
+        Public Sub New()
+        End Sub
+        Public Sub New(ByVal propertyName As String)
+            MyBase.New(propertyName)
+        End Sub
+
+        Public ReadOnly Property Nazov As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Nazov"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Kategoria1 As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Kategoria1"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Kategoria2 As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Kategoria2"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Kategoria3 As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Kategoria3"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Kategoria4 As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Kategoria4"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Kategoria5 As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Kategoria5"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Kategoria6 As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Kategoria6"))
+            End Get
+        End Property
+    End Class
 End Class
 ''' <summary>
 ''' Holds the same pair that GetCriteriaKategorieDokladu filters on. Note that the constructor
