@@ -2724,6 +2724,37 @@ Public Class tZariadenie : Inherits XpoEcoSun
                 Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("TechnickeParametre"))
             End Get
         End Property
+        ' VyhovujePrevadzke, PopisStavu, Prehliadky, DefiniciePrehliadok and UmiestnenieObjekt are declared by
+        ' every device kind (IVtzZariadenie), so the callers take their names from the common Fields.
+        Public ReadOnly Property VyhovujePrevadzke As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("VyhovujePrevadzke"))
+            End Get
+        End Property
+
+        Public ReadOnly Property PopisStavu As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("PopisStavu"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Prehliadky As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Prehliadky"))
+            End Get
+        End Property
+
+        Public ReadOnly Property DefiniciePrehliadok As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("DefiniciePrehliadok"))
+            End Get
+        End Property
+
+        Public ReadOnly Property UmiestnenieObjekt As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("UmiestnenieObjekt"))
+            End Get
+        End Property
     End Class
 
     Public Shared ReadOnly Property Fields As FieldsClass
