@@ -106,6 +106,7 @@ Public Class tVtzPoziarnaNadrz
     ''' Both aliases above refer to this collection by the name Prehliadky, so renaming it
     ''' breaks them.
     ''' </summary>
+    <Association("PoziarnaNadrz-Prehliadka", GetType(tPrehliadka))>
     Public ReadOnly Property Prehliadky As XPCollectionSun Implements IVtzZariadenie.Prehliadky
         Get
             Return CType(GetCollection("Prehliadky"), XPCollectionSun)

@@ -201,6 +201,7 @@ Public Class tVtzPoziarnyUzaver
     ''' Implements IVtzZariadenie.Prehliadky. Both inspection aliases above filter this collection
     ''' by Termin and Datum.
     ''' </summary>
+    <Association("PoziarnyUzaver-Prehliadka", GetType(tPrehliadka))>
     Public ReadOnly Property Prehliadky As XPCollectionSun Implements IVtzZariadenie.Prehliadky
         Get
             Return CType(GetCollection(NameOf(Prehliadky)), XPCollectionSun)

@@ -212,7 +212,7 @@ Public Class tVtzZariadenieDraha
    ''' The association name must match the one on the inspection side. Inspections are not
    ''' aggregated, so they are not deleted together with this record.
    ''' </summary>
-   <Association("ZariadenieDraha-Prehliadky")>
+   <Association("ZariadenieDraha-Prehliadka", GetType(tPrehliadka))>
    Public ReadOnly Property Prehliadky() As XPCollectionSun Implements IVtzZariadenie.Prehliadky
       Get
          Return GetCollection("Prehliadky")

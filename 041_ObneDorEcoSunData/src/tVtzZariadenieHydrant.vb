@@ -382,7 +382,7 @@ Public Class tVtzZariadenieHydrant
     ''' Aggregated: inspections are saved and deleted together with the hydrant. The association
     ''' name must match the one on tPrehliadkaHydrant.
     ''' </summary>
-    <Association("ZariadenieHydrant-Prehliadky", GetType(tPrehliadkaHydrant))>
+    <Association("ZariadenieHydrant-Prehliadka", GetType(tPrehliadkaHydrant))>
     <DevExpress.Xpo.Aggregated()>
     Public ReadOnly Property Prehliadky As XPCollectionSun Implements IVtzZariadenie.Prehliadky
         Get

@@ -132,7 +132,7 @@ Public Class tVtzZariadenieNezaradene
     ''' The association name must match the one on the tPrehliadka side. Aggregated makes the
     ''' inspections owned by the device, so they are deleted with it.
     ''' </summary>
-    <Association("ZariadenieNezaradene-CastiDokumentov", GetType(tPrehliadka)), Aggregated>
+    <Association("ZariadenieNezaradene-Prehliadka", GetType(tPrehliadka)), Aggregated>
     Public ReadOnly Property Prehliadky As XPCollectionSun Implements IVtzZariadenie.Prehliadky
         Get
             Return CType(GetCollection("Prehliadky"), XPCollectionSun)

@@ -138,6 +138,7 @@ Public Class tVtzZariadeniePHP
             SetPropertyValue(NameOf(VyhovujePrevadzke), _vyhovujePrevadzke, Value)
         End Set
     End Property
+    <Association("ZariadeniePHP-Prehliadka", GetType(tPrehliadka))>
     Public ReadOnly Property Prehliadky As XPCollectionSun Implements IVtzZariadenie.Prehliadky
         Get
             Return GetCollection(NameOf(Prehliadky))

@@ -417,6 +417,7 @@ Public Class tVtzZariadeniePlynove
     ''' It is exposed through IVtzZariadenie, and the three inspection flags below are computed
     ''' from it.
     ''' </summary>
+    <Association("ZariadeniePlynove-Prehliadka", GetType(tPrehliadka))>
     Public ReadOnly Property Prehliadky As XPCollectionSun Implements IVtzZariadenie.Prehliadky
         Get
             Return CType(GetCollection("Prehliadky"), XPCollectionSun)

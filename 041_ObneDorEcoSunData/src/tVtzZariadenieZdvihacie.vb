@@ -189,6 +189,7 @@ Public Class tVtzZariadenieZdvihacie
     ''' The string passed to GetCollection must match the property name, and a mismatch is not
     ''' caught at compile time.
     ''' </summary>
+    <Association("ZariadenieZdvihacie-Prehliadka", GetType(tPrehliadka))>
     Public ReadOnly Property Prehliadky As XPCollectionSun Implements IVtzZariadenie.Prehliadky
         Get
             Return GetCollection("Prehliadky")

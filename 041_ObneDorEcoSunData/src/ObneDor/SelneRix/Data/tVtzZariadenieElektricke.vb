@@ -586,7 +586,7 @@ Namespace Global.ObneDor.EcoSun.Data
         ''' the name used on the tPrehliadka side. This collection also satisfies
         ''' IVtzZariadenie.Prehliadky.
         ''' </summary>
-        <Association("ZariadenieElektricke-Prehliadky", GetType(tPrehliadka))> <DXDisplayName(GetType(tVtzZariadenieElektricke), "SelneRixDataRes", "Prehliadky", "Prehliadky")>
+        <Association("ZariadenieElektricke-Prehliadka", GetType(tPrehliadka))> <DXDisplayName(GetType(tVtzZariadenieElektricke), "SelneRixDataRes", "Prehliadky", "Prehliadky")>
         Public ReadOnly Property Prehliadky As XPCollectionSun Implements IVtzZariadenie.Prehliadky
             Get
                 ' The name passed to GetCollection must equal the property name. The collection
