@@ -795,6 +795,7 @@ Public Class tZariadenie : Inherits XpoEcoSun
         End Get
     End Property
 
+    <Association("Zariadenie-Bilancia", GetType(tBilancia))>
     Public Overloads ReadOnly Property Bilancia As XPCollectionSun(Of tBilancia) Implements iBilancia.Bilancia
         Get
             Return GetCollection(Of tBilancia)(NameOf(Bilancia))
@@ -1550,6 +1551,7 @@ Public Class tZariadenie : Inherits XpoEcoSun
     Private _skupinaZariadeni As tSkupinaZariadeni
 
 #Disable Warning BC42105, BC42106, BC42107
+    <Association("Zariadenie-Prace", GetType(tPraca))>
     Public Overloads ReadOnly Property Prace As XPCollectionSun(Of tPraca) Implements iBilancia.Prace
         Get
             Return GetCollection(Of tPraca)(NameOf(Prace))
