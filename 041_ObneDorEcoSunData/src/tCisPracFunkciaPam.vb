@@ -256,7 +256,7 @@ Public Class tCisPracFunkciaPamValidator
             ' The rule object keeps Sprava and TypChyby between calls. Validacia calls this
             ' first so a duplicate message from an earlier check does not stay on a record
             ' that is now empty.
-            Sprava = Kód_nesmie_byť_prázdny
+            Sprava = My.Resources.Kód_nesmie_byť_prázdny
             TypChyby = ErrorType.Critical
         End Sub
 
@@ -270,7 +270,7 @@ Public Class tCisPracFunkciaPamValidator
                 ' This fails when another record already has the same Kod. Only non-empty
                 ' codes reach this check.
                 If Not BussinessObjekt.ValidaciaDuplicityStlpca(tCisPracFunkciaPam.Fields.Kod.PropertyName, Nothing, False, Nothing) Then
-                    Sprava = Duplicitný_kód
+                    Sprava = My.Resources.Duplicitný_kód
                     TypChyby = ErrorType.Critical
                     Return False
                 Else
@@ -292,7 +292,7 @@ Public Class tCisPracFunkciaPamValidator
         End Sub
 
         Public Overrides Sub NastavDefaultChybu()
-            Sprava = Názov_nesmie_byť_prázdny
+            Sprava = My.Resources.Názov_nesmie_byť_prázdny
             TypChyby = ErrorType.Critical
         End Sub
 
@@ -303,7 +303,7 @@ Public Class tCisPracFunkciaPamValidator
                 Return False
             Else
                 If Not BussinessObjekt.ValidaciaDuplicityStlpca(tCisPracFunkciaPam.Fields.Nazov.PropertyName, Nothing, False, Nothing) Then
-                    Sprava = Duplicitný_názov
+                    Sprava = My.Resources.Duplicitný_názov
                     TypChyby = ErrorType.Critical
                     Return False
                 Else
