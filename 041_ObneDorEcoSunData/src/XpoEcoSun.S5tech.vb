@@ -3,19 +3,11 @@
 ' newValue, oldValue) just before SetPropertyValue, while the field still holds the old value. The changed
 ' member itself is collected by the framework's change log (OnChanged -> LogZmien); here a real change stamps
 ' the record as changed now, by the current user.
-' AplikaciaDataSelneRix: the SelneRix spelling of AplikaciaDataEcoSun that the SelneRix halves and the parts
-' above 041 read on records.
 Partial Public Class XpoEcoSun
 
     Protected Sub AddChangeHistory(propertyName As String, newValue As Object, oldValue As Object)
         If IsLoading OrElse Object.Equals(newValue, oldValue) Then Exit Sub
         SetLogZmena(True)
     End Sub
-
-    Public ReadOnly Property AplikaciaDataSelneRix As AplikaciaDataEcosun
-        Get
-            Return AplikaciaDataEcoSun
-        End Get
-    End Property
 
 End Class

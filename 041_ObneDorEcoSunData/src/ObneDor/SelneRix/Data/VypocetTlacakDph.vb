@@ -4,7 +4,6 @@ Imports System.Runtime.CompilerServices
 Imports ObneDor.SelneRix.Data.UnitOfWorkSelneRix
 Imports ObneDor.Fw.Translator
 Imports ObneDor.Fw.Win
-Imports saxon = Net.Sf.Saxon
 Imports saxonhe = Saxon.Api
 Imports System.Runtime.Caching
 Imports System.Xml.Xsl
