@@ -181,7 +181,7 @@ Partial Public NotInheritable Class NakupySluzba
         Next
         For Each nakup In kTrasovaniu
             Dotkni(nakup.Karta)
-            PrepocitajMnozstvaDokladu(nakup, Nothing)
+            PrepocitajMnozstvaDokladu(nakup)
         Next
     End Sub
 
