@@ -3,6 +3,7 @@ Public Module tTypPohybuExtensions
   ''' True for the listed movement codes and for codes 250 through 259. Every other code returns
   ''' False.
   ''' </summary>
+  <System.Runtime.CompilerServices.Extension>
   Public Function MozemAplikovatNeulozitDokBezNapojeniaNaObj(typPohybu As tTypPohybu) As Boolean
 
     Dim lNeulozitDokBezNapojeniaNaObj As Boolean
