@@ -795,6 +795,7 @@ Public Class tZariadenie : Inherits XpoEcoSun
         End Get
     End Property
 
+    <Association("Zariadenie-Bilancia", GetType(tBilancia))>
     Public Overloads ReadOnly Property Bilancia As XPCollectionSun(Of tBilancia) Implements iBilancia.Bilancia
         Get
             Return GetCollection(Of tBilancia)(NameOf(Bilancia))
@@ -1550,6 +1551,7 @@ Public Class tZariadenie : Inherits XpoEcoSun
     Private _skupinaZariadeni As tSkupinaZariadeni
 
 #Disable Warning BC42105, BC42106, BC42107
+    <Association("Zariadenie-Prace", GetType(tPraca))>
     Public Overloads ReadOnly Property Prace As XPCollectionSun(Of tPraca) Implements iBilancia.Prace
         Get
             Return GetCollection(Of tPraca)(NameOf(Prace))
@@ -2687,6 +2689,72 @@ Public Class tZariadenie : Inherits XpoEcoSun
         Public ReadOnly Property LogText As OperandProperty
             Get
                 Return New OperandProperty(GetNestedName(LogTextFieldName))
+            End Get
+        End Property
+        Public ReadOnly Property CelkovaCena As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("CelkovaCena"))
+            End Get
+        End Property
+
+        Public ReadOnly Property NezobrazovatCenu As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("NezobrazovatCenu"))
+            End Get
+        End Property
+
+        Public ReadOnly Property DruhTechnickehoParametra As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("DruhTechnickehoParametra"))
+            End Get
+        End Property
+
+        Public ReadOnly Property ObsluhaZariadenia As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("ObsluhaZariadenia"))
+            End Get
+        End Property
+
+        Public ReadOnly Property BezpecnostnePrislusenstva As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("BezpecnostnePrislusenstva"))
+            End Get
+        End Property
+
+        Public ReadOnly Property TechnickeParametre As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("TechnickeParametre"))
+            End Get
+        End Property
+        ' VyhovujePrevadzke, PopisStavu, Prehliadky, DefiniciePrehliadok and UmiestnenieObjekt are declared by
+        ' every device kind (IVtzZariadenie), so the callers take their names from the common Fields.
+        Public ReadOnly Property VyhovujePrevadzke As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("VyhovujePrevadzke"))
+            End Get
+        End Property
+
+        Public ReadOnly Property PopisStavu As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("PopisStavu"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Prehliadky As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Prehliadky"))
+            End Get
+        End Property
+
+        Public ReadOnly Property DefiniciePrehliadok As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("DefiniciePrehliadok"))
+            End Get
+        End Property
+
+        Public ReadOnly Property UmiestnenieObjekt As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("UmiestnenieObjekt"))
             End Get
         End Property
     End Class
