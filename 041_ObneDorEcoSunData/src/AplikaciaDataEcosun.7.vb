@@ -12,7 +12,6 @@ Imports System.ComponentModel.Design
 Partial Public Class AplikaciaDataEcosun
   Inherits AplikaciaData
 
-  Public ReadOnly Property Licencie As tLicencie
   ''' <summary>
   ''' Adds the case and task fields. The single check on DatumPoziadavky decides for every member
   ''' below, including the one on tUloha, so they are added all together or not at all. A new

@@ -28,7 +28,7 @@ Public Class tZmluvaTyp
 
     Private _PoradieRiadku As Decimal
     <GroupField("Systémové polia"), IndexedAttribute(), DXDisplayNameAttribute(GetType(tZmluvaTyp), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
-    Public Property iPoradieRiadku() As Decimal Implements iPoradie.PoradieRiadku
+    Public Property iPoradieRiadku() As Decimal Implements iPoradie.iPoradieRiadku
         Get
             Return Me._PoradieRiadku
         End Get
@@ -301,7 +301,7 @@ Public Class tKategoriaKontaktu4
 
     Private _PoradieRiadku As Decimal
     <GroupField("Systémové polia"), IndexedAttribute(), DXDisplayName(GetType(tKategoriaKontaktu4), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
-    Public Property iPoradieRiadku() As Decimal Implements iPoradie.PoradieRiadku
+    Public Property iPoradieRiadku() As Decimal Implements iPoradie.iPoradieRiadku
         Get
             Return Me._PoradieRiadku
         End Get

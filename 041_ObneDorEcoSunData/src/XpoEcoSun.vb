@@ -11,6 +11,7 @@ Imports TaxisDrvAPI
 Imports FiscalEcoSun
 
 #Region "Globálne Enum  "
+#If False Then ' second copy of eAkaCenaTyp (another version's members); DataEnums.vb's copy builds
 ''' <summary>
 ''' Cena ktorá sa bude vydávať pri predaji , alebo sa zobrazí napr. pri otvorenom stole
 ''' </summary>
@@ -29,6 +30,7 @@ Public Enum eAkaCenaTyp
     <DescriptionCS("Nákupná pred zľavou"), DescriptionEN("Purchase before discount")>
     NakupnaCenaPredZlavou = 3
 End Enum
+#End If
 
 #End Region
 

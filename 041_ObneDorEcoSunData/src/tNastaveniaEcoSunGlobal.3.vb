@@ -721,7 +721,7 @@ Partial Public Class tNastaveniaEcoSunGlobal
     ''' NovyVyberSablon, RevSpravy2020 and StareSkoleniaOsvedcenia are Booleans that start False
     ''' on a new record.
     ''' </summary>
-    <DXLocalizedDescription(GetType(tNastaveniaEcoSunGlobal), NameOf(NastaveniaOpistNastaveniaEcoSunGlobalNovyVyberSablon), NameOf(EcoSunDataRes), "Nový výber šablón do revíznych správ")>
+    <DXLocalizedDescription(GetType(tNastaveniaEcoSunGlobal), NameOf(EcoSunDataRes.NastaveniaOpistNastaveniaEcoSunGlobalNovyVyberSablon), NameOf(EcoSunDataRes), "Nový výber šablón do revíznych správ")>
     Public Property NovyVyberSablon As Boolean
         Get
             Return _novyVyberSablon
@@ -731,7 +731,7 @@ Partial Public Class tNastaveniaEcoSunGlobal
         End Set
     End Property
 
-    <DXLocalizedDescription(GetType(tNastaveniaEcoSunGlobal), NameOf(NastaveniaOpistNastaveniaEcoSunGlobalRevSpravy2020), NameOf(EcoSunDataRes), "Zjednodušený spôsob vytvárania revíznych správ (šablóny)")>
+    <DXLocalizedDescription(GetType(tNastaveniaEcoSunGlobal), NameOf(EcoSunDataRes.NastaveniaOpistNastaveniaEcoSunGlobalRevSpravy2020), NameOf(EcoSunDataRes), "Zjednodušený spôsob vytvárania revíznych správ (šablóny)")>
     Public Property RevSpravy2020 As Boolean
         Get
             Return _revSpravy2020
@@ -741,7 +741,7 @@ Partial Public Class tNastaveniaEcoSunGlobal
         End Set
     End Property
 
-    <DXLocalizedDescription(GetType(tNastaveniaEcoSunGlobal), NameOf(NastaveniaOpistNastaveniaEcoSunGlobalStareSkoleniaOsvedcenia), NameOf(EcoSunDataRes), "Použiť VTZ školenia a osvedčeia")>
+    <DXLocalizedDescription(GetType(tNastaveniaEcoSunGlobal), NameOf(EcoSunDataRes.NastaveniaOpistNastaveniaEcoSunGlobalStareSkoleniaOsvedcenia), NameOf(EcoSunDataRes), "Použiť VTZ školenia a osvedčeia")>
     Public Property StareSkoleniaOsvedcenia As Boolean
         Get
             Return _stareSkoleniaOsvedcenia

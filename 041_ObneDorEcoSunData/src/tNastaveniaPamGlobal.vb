@@ -1352,13 +1352,13 @@ Public Class tNastaveniaPamGlobal
 #Region "Okres, Okec, atd..."
 
 
-    Dim _Okec As Organizacie.tOkec
+    Dim _Okec As tOkec
     <DXDisplayName(GetType(tNastaveniaPamGlobal), "EcoSunDataRes", "Okec", "Okec")>
-    Public Property Okec As Organizacie.tOkec
+    Public Property Okec As tOkec
         Get
             Return _Okec
         End Get
-        Set(value As Organizacie.tOkec)
+        Set(value As tOkec)
             SetPropertyValue(NameOf(Okec), _Okec, value)
         End Set
     End Property
@@ -2854,9 +2854,9 @@ Public Class tNastaveniaPamGlobal
         ''' Returns the related class's own FieldsClass, so that class's members can be addressed
         ''' through the Okec reference.
         ''' </summary>
-        Public ReadOnly Property Okec As Organizacie.tOkec.FieldsClass
+        Public ReadOnly Property Okec As tOkec.FieldsClass
             Get
-                Return New Organizacie.tOkec.FieldsClass(GetNestedName(tNastaveniaPamGlobal.FieldsClass.OkecFieldName))
+                Return New tOkec.FieldsClass(GetNestedName(tNastaveniaPamGlobal.FieldsClass.OkecFieldName))
             End Get
         End Property
 

@@ -634,7 +634,7 @@ Public Class tNastaveniaPuGlobal
     ''' the database. In memory the property holds the converted-back form. Both tokens use the
     ''' converter; the expiry dates and the version do not.
     ''' </summary>
-    <ValueConverter(GetType(ObneDor.Fw.Data.Encryption))>
+    <ValueConverter(GetType(Encryption))>
     <ShowInGrid(InGrid.ShowAlways)>
     <DXDisplayName(GetType(tBanka), "EcoSunDataRes", "APITB_AccessToken", "AccessToken")>
     Public Property APITB_AccessToken As String
@@ -646,7 +646,7 @@ Public Class tNastaveniaPuGlobal
         End Set
     End Property
 
-    <ValueConverter(GetType(ObneDor.Fw.Data.Encryption))>
+    <ValueConverter(GetType(Encryption))>
     <ShowInGrid(InGrid.ShowAlways)>
     <DXDisplayName(GetType(tBanka), "EcoSunDataRes", "APITB_RefreshToken", "RefreshToken")>
     Public Property APITB_RefreshToken As String
