@@ -12,7 +12,7 @@ Public Class MostikDataVtz
         typ = eAplikaciaTyp.Vtz
     End Sub
 
-    Public Overrides Sub InitData(lAplikaciaData As AplikaciaData, Optional lenRocne As eRocneKonverzie = eRocneKonverzie.okno)
+    Public Overrides Sub InitData(lAplikaciaData As AplikaciaData, lenRocne As eRocneKonverzie)
         MyBase.InitData(lAplikaciaData, lenRocne)
 
     End Sub
