@@ -304,7 +304,7 @@ Partial Public Class AplikaciaDataEcosun
             End If
 
             If SpolocneAppData.Fibra Then
-                UpravFibraDict(dict)
+                UpravObdalioDict(dict)
             End If
 
             If SpolocneAppData.Belrelin Then
@@ -399,7 +399,7 @@ Partial Public Class AplikaciaDataEcosun
 
 
             If SpolocneAppData.Abse Then
-                UpravAbseDict(dict)
+                UpravEvmeviaDict(dict)
             End If
 
             If SpolocneAppData.Obvofen Then
@@ -492,8 +492,8 @@ Partial Public Class AplikaciaDataEcosun
                 UpravElvaVioDict(dict)
             End If
 
-            If SpolocneAppData.LantaRo Then
-                UpravLantaRoDict(dict)
+            If SpolocneAppData.ObrarelCentrala Then
+                UpravObrarelCentralaDict(dict)
             End If
 
             If SpolocneAppData.Daldavan Then
