@@ -222,7 +222,7 @@ Partial Public Class AplikaciaDataEcosun
                     ' Prevedene, Chybajuce) whose names are built from that text, so it must be
                     ' usable in a member name.
                     For Each skladName As String In txt.Split(","c)
-                        Dim cisloSkladu As String = Sql.Trim(skladName.Split(";"c)(0))
+                        Dim cisloSkladu As String = Trim(skladName.Split(";"c)(0))
                         Me.CreatePersistentDecimal(dict, GetType(tSumarPoloziekZODPFV), "Stav" + cisloSkladu, "Stav na " + cisloSkladu, "", Nothing)
                         Me.CreatePersistentDecimal(dict, GetType(tSumarPoloziekZODPFV), "Prevedene" + cisloSkladu, "Prevedené z " + cisloSkladu, "", Nothing)
                         Me.CreatePersistentDecimal(dict, GetType(tSumarPoloziekZODPFV), "Chybajuce" + cisloSkladu, "Chýba na " + cisloSkladu, "", Nothing)
@@ -235,7 +235,7 @@ Partial Public Class AplikaciaDataEcosun
                         Dim skladyNaObjednat As String = txt.Split(","c).Last
 
                         For Each skladName As String In skladyNaObjednat.Split(";"c)
-                            Me.CreatePersistentDecimal(dict, GetType(tSumarPoloziekZODPFV), "Objednane" + Sql.Trim(skladName), "Objednané na fiktívny sklad " + Sql.Trim(skladName), "", Nothing)
+                            Me.CreatePersistentDecimal(dict, GetType(tSumarPoloziekZODPFV), "Objednane" + Trim(skladName), "Objednané na fiktívny sklad " + Trim(skladName), "", Nothing)
                         Next
 
                     End If

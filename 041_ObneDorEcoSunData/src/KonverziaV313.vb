@@ -26,7 +26,7 @@ Public Class KonverziaV313
         Public Sub New(lAplikaciaData As AplikaciaData)
             MyBase.New(lAplikaciaData)
             Me.Druh = 0
-            Me.Sprava = String.Format(My.Resources.Konverzia_na_tabulke_0_neprebe, KonvertorName())
+            Me.Sprava = String.Format(My.Resources.Konverzia_na_tabulke_0_neprebe, KonvertorName)
             Me.TypChyby = DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical
         End Sub
 
