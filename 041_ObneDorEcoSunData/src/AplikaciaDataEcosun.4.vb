@@ -156,28 +156,28 @@ Partial Public Class AplikaciaDataEcosun
             PravneVeciInfo = MetaDataInfo.CreateMember("RiadiacaOsoba", GetType(tOsoba))
         End If
         PravneVeciInfo.AddAttribute(New ObneDor.Fw.Data.ShowInGridAttribute(Fw.Data.InGrid.Vzdy_skryt))
-        PravneVeciInfo.AddAttribute(New System.ComponentModel.DXDisplayNameAttribute(GetType(tOrganizacia), "EcoSunDataRes", NameOf(tOrganizacia.RiadiacaOsoba), "Riadiaca Osoba"))
+        PravneVeciInfo.AddAttribute(New System.ComponentModel.DXDisplayNameAttribute(GetType(tOrganizacia), "EcoSunDataRes", "RiadiacaOsoba", "Riadiaca Osoba"))
 
         PravneVeciInfo = MetaDataInfo.FindMember("RiadiacaOsoba2")
         If PravneVeciInfo Is Nothing Then
             PravneVeciInfo = MetaDataInfo.CreateMember("RiadiacaOsoba2", GetType(tOsoba))
         End If
         PravneVeciInfo.AddAttribute(New ObneDor.Fw.Data.ShowInGridAttribute(Fw.Data.InGrid.Vzdy_skryt))
-        PravneVeciInfo.AddAttribute(New System.ComponentModel.DXDisplayNameAttribute(GetType(tOrganizacia), "EcoSunDataRes", NameOf(tOrganizacia.RiadiacaOsoba2), "Riadiaca Osoba 2"))
+        PravneVeciInfo.AddAttribute(New System.ComponentModel.DXDisplayNameAttribute(GetType(tOrganizacia), "EcoSunDataRes", "RiadiacaOsoba2", "Riadiaca Osoba 2"))
 
         PravneVeciInfo = MetaDataInfo.FindMember("FakturacnaOsoba")
         If PravneVeciInfo Is Nothing Then
             PravneVeciInfo = MetaDataInfo.CreateMember("FakturacnaOsoba", GetType(tOsoba))
         End If
         PravneVeciInfo.AddAttribute(New ObneDor.Fw.Data.ShowInGridAttribute(Fw.Data.InGrid.Vzdy_skryt))
-        PravneVeciInfo.AddAttribute(New System.ComponentModel.DXDisplayNameAttribute(GetType(tOrganizacia), "EcoSunDataRes", NameOf(tOrganizacia.FakturacnaOsoba), "Fakturačná osoba"))
+        PravneVeciInfo.AddAttribute(New System.ComponentModel.DXDisplayNameAttribute(GetType(tOrganizacia), "EcoSunDataRes", "FakturacnaOsoba", "Fakturačná osoba"))
 
         PravneVeciInfo = MetaDataInfo.FindMember("FakturacnaOsoba2")
         If PravneVeciInfo Is Nothing Then
             PravneVeciInfo = MetaDataInfo.CreateMember("FakturacnaOsoba2", GetType(tOsoba))
         End If
         PravneVeciInfo.AddAttribute(New ObneDor.Fw.Data.ShowInGridAttribute(Fw.Data.InGrid.Vzdy_skryt))
-        PravneVeciInfo.AddAttribute(New System.ComponentModel.DXDisplayNameAttribute(GetType(tOrganizacia), "EcoSunDataRes", NameOf(tOrganizacia.FakturacnaOsoba2), "Fakturačná osoba2"))
+        PravneVeciInfo.AddAttribute(New System.ComponentModel.DXDisplayNameAttribute(GetType(tOrganizacia), "EcoSunDataRes", "FakturacnaOsoba2", "Fakturačná osoba2"))
 
         'pre tOsoba
         MetaDataInfo = dict.GetClassInfo(GetType(tOsoba))
@@ -188,7 +188,7 @@ Partial Public Class AplikaciaDataEcosun
         End If
 
         PravneVeciInfo.AddAttribute(New ObneDor.Fw.Data.ShowInGridAttribute(Fw.Data.InGrid.Vzdy_skryt))
-        PravneVeciInfo.AddAttribute(New System.ComponentModel.DXDisplayNameAttribute(GetType(tOsoba), "EcoSunDataRes", NameOf(tOsoba.Kod), "Kód"))
+        PravneVeciInfo.AddAttribute(New System.ComponentModel.DXDisplayNameAttribute(GetType(tOsoba), "EcoSunDataRes", "Kod", "Kód"))
 
         'nadstavba na pravne veci - do zoznamu
         Dim TypeInfo As XPClassInfo = Nothing
@@ -240,34 +240,34 @@ Partial Public Class AplikaciaDataEcosun
     ''' </summary>
     Private Shared Sub UpravTelvinorDict(ByVal dict As XPDictionary)
         Dim classinfo = dict.GetClassInfo(GetType(tPripad))
-        If classinfo.FindMember(NameOf(tPripad.KategoriaZariadenia)) Is Nothing Then
-            Dim CustomMember = classinfo.CreateMember(NameOf(tPripad.KategoriaZariadenia), GetType(tKategoriaZariadenia))
+        If classinfo.FindMember("KategoriaZariadenia") Is Nothing Then
+            Dim CustomMember = classinfo.CreateMember("KategoriaZariadenia", GetType(tKategoriaZariadenia))
             CustomMember.AddAttribute(New ObneDor.Fw.Data.ShowInGridAttribute(Fw.Data.InGrid.Vzdy_ukazat))
             ' The captions here come from the project resources, not from the EcoSunDataRes keys
             ' used in the other methods.
             CustomMember.AddAttribute(New DevExpress.Xpo.DisplayNameAttribute(My.Resources.KategoriaZariadenia))
 
-            CustomMember = classinfo.CreateMember(NameOf(tPripad.ZdrojKontaktu), GetType(tZdrojKontaktu))
+            CustomMember = classinfo.CreateMember("ZdrojKontaktu", GetType(tZdrojKontaktu))
             CustomMember.AddAttribute(New ObneDor.Fw.Data.ShowInGridAttribute(Fw.Data.InGrid.Vzdy_ukazat))
             CustomMember.AddAttribute(New DevExpress.Xpo.DisplayNameAttribute(My.Resources.ZdrojKontaktu0))
 
-            Dim memberVkZaciatok = classinfo.CreateMember(NameOf(tPripad.DatumVkZaciatok), GetType(DateTime))
+            Dim memberVkZaciatok = classinfo.CreateMember("DatumVkZaciatok", GetType(DateTime))
             memberVkZaciatok.AddAttribute(New ObneDor.Fw.Data.ShowInGridAttribute(Fw.Data.InGrid.Vzdy_ukazat))
             memberVkZaciatok.AddAttribute(New DevExpress.Xpo.DisplayNameAttribute(My.Resources.Začiatok_výber_konania))
 
-            Dim memberVkKoniec = classinfo.CreateMember(NameOf(tPripad.DatumVkKoniec), GetType(DateTime))
+            Dim memberVkKoniec = classinfo.CreateMember("DatumVkKoniec", GetType(DateTime))
             memberVkKoniec.AddAttribute(New ObneDor.Fw.Data.ShowInGridAttribute(Fw.Data.InGrid.Vzdy_ukazat))
             memberVkKoniec.AddAttribute(New DevExpress.Xpo.DisplayNameAttribute(My.Resources.Koniec_výber_konania))
 
-            Dim memberZmlZaciatok = classinfo.CreateMember(NameOf(tPripad.DatumZmlZaciatok), GetType(DateTime))
+            Dim memberZmlZaciatok = classinfo.CreateMember("DatumZmlZaciatok", GetType(DateTime))
             memberZmlZaciatok.AddAttribute(New ObneDor.Fw.Data.ShowInGridAttribute(Fw.Data.InGrid.Vzdy_ukazat))
             memberZmlZaciatok.AddAttribute(New DevExpress.Xpo.DisplayNameAttribute(My.Resources.Začiatok_zmluvy))
 
-            Dim memberZmlKoniec = classinfo.CreateMember(NameOf(tPripad.DatumZmlKoniec), GetType(DateTime))
+            Dim memberZmlKoniec = classinfo.CreateMember("DatumZmlKoniec", GetType(DateTime))
             memberZmlKoniec.AddAttribute(New ObneDor.Fw.Data.ShowInGridAttribute(Fw.Data.InGrid.Vzdy_ukazat))
             memberZmlKoniec.AddAttribute(New DevExpress.Xpo.DisplayNameAttribute(My.Resources.Koniec_zmluvy))
 
-            Dim memberDodania = classinfo.CreateMember(NameOf(tPripad.DatumDodania), GetType(DateTime))
+            Dim memberDodania = classinfo.CreateMember("DatumDodania", GetType(DateTime))
             memberDodania.AddAttribute(New ObneDor.Fw.Data.ShowInGridAttribute(Fw.Data.InGrid.Vzdy_ukazat))
             memberDodania.AddAttribute(New DevExpress.Xpo.DisplayNameAttribute(My.Resources.Dátum_dodania))
         End If
@@ -276,9 +276,9 @@ Partial Public Class AplikaciaDataEcosun
 
     Private Sub UpravTorneriaDict(dict As DevExpress.Xpo.Metadata.XPDictionary)
         'pre tDokladPEVE
-        Me.CreatePersistentString(dict, GetType(tDokladPEVE), NameOf(tDokladPEVE.SarzaKrystal), "Číslo šarže v kryštalickej forme", "", 100, Nothing)
-        Me.CreatePersistentDate(dict, GetType(tDokladPEVE), NameOf(tDokladPEVE.DatumVyroby), "Dátum výroby", "", Nothing)
-        Me.CreatePersistentDecimal(dict, GetType(tDokladPEVE), NameOf(tDokladPEVE.ObsahTitracne), "Obsah titračne v %", "", Nothing)
+        Me.CreatePersistentString(dict, GetType(tDokladPEVE), "SarzaKrystal", "Číslo šarže v kryštalickej forme", "", 100, Nothing)
+        Me.CreatePersistentDate(dict, GetType(tDokladPEVE), "DatumVyroby", "Dátum výroby", "", Nothing)
+        Me.CreatePersistentDecimal(dict, GetType(tDokladPEVE), "ObsahTitracne", "Obsah titračne v %", "", Nothing)
     End Sub
 
     Private Sub UpravPlastikDict(dict As DevExpress.Xpo.Metadata.XPDictionary)
@@ -302,8 +302,8 @@ Partial Public Class AplikaciaDataEcosun
     Private Sub UpravObbelixDict(dict As DevExpress.Xpo.Metadata.XPDictionary)
         Dim classInfo = dict.GetClassInfo(GetType(tKategoriaKarty1))
         ' The member is created only when the class does not already declare it.
-        If classInfo.FindMember(NameOf(tKategoriaKarty1.TovarovaSkupina)) Is Nothing Then
-            Dim member = classInfo.CreateMember(NameOf(tKategoriaKarty1.TovarovaSkupina), GetType(tKartaSkupina))
+        If classInfo.FindMember("TovarovaSkupina") Is Nothing Then
+            Dim member = classInfo.CreateMember("TovarovaSkupina", GetType(tKartaSkupina))
         End If
 
     End Sub

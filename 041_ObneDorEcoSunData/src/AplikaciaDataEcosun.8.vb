@@ -12,10 +12,10 @@ Partial Public Class AplikaciaDataEcosun
 
 
     Private Sub UpravQuataviaDict(dict As XPDictionary)
-        CreatePersistentBoolean(dict, GetType(tPol), NameOf(tPol.Komin), "Komín", "", Nothing)
-        CreatePersistentInteger(dict, GetType(tPol), NameOf(tPol.Vyska), "Výška", "", Nothing)
+        CreatePersistentBoolean(dict, GetType(tPol), "Komin", "Komín", "", Nothing)
+        CreatePersistentInteger(dict, GetType(tPol), "Vyska", "Výška", "", Nothing)
 
-        CreatePersistentXpo(dict, GetType(tPol), GetType(Guid), NameOf(tPol.SuvisiacaPol), "Súvisiaca položka", 100, Nothing)
+        CreatePersistentXpo(dict, GetType(tPol), GetType(Guid), "SuvisiacaPol", "Súvisiaca položka", 100, Nothing)
 
         Dim tNastaveniaInfo As XPClassInfo = dict.GetClassInfo(GetType(tNastaveniaOasisGlobal))
         Dim propInfo As XPMemberInfo
@@ -52,13 +52,13 @@ Partial Public Class AplikaciaDataEcosun
 
         CreatePersistentBoolean(dict, GetType(tPol), "NastavPartnerZlava", "Nastav zľavu partnera", "", Nothing)
 
-        CreatePersistentBoolean(dict, GetType(tNastaveniaOasisGlobal), NameOf(tNastaveniaOasisGlobal.DoEshopiPosielat4NoveTecDocStlpce), "Do eshopu posielať 4 nové TecDoc stĺpce", "", Nothing)
+        CreatePersistentBoolean(dict, GetType(tNastaveniaOasisGlobal), "DoEshopiPosielat4NoveTecDocStlpce", "Do eshopu posielať 4 nové TecDoc stĺpce", "", Nothing)
     End Sub
 
 
     Private Sub UpravQuavazoDict(dict As XPDictionary)
 
-        CreatePersistentBoolean(dict, GetType(tOrganizacia), NameOf(tOrganizacia.GenerovatPenale), "Generovať penále", "", Nothing)
+        CreatePersistentBoolean(dict, GetType(tOrganizacia), "GenerovatPenale", "Generovať penále", "", Nothing)
 
         Dim tNastaveniaInfo As XPClassInfo = dict.GetClassInfo(GetType(tNastaveniaOasisGlobal))
         Dim propInfo As XPMemberInfo
@@ -152,10 +152,10 @@ Partial Public Class AplikaciaDataEcosun
 
     Private Sub UpravZenvoLorDict(dict As XPDictionary)
         ' Fields 01 to 04 correspond to warehouses 51 to 54, as the captions show.
-        CreatePersistentDecimal(dict, GetType(tPripad), NameOf(tPripad.HodnotaZapoziciekSklad01), "Sklad 51 - ZENVOLOR hodnota požičaného tovaru", "", Nothing)
-        CreatePersistentDecimal(dict, GetType(tPripad), NameOf(tPripad.HodnotaZapoziciekSklad02), "Sklad 52 - DOKA hodnota požičaného tovaru", "", Nothing)
-        CreatePersistentDecimal(dict, GetType(tPripad), NameOf(tPripad.HodnotaZapoziciekSklad03), "Sklad 53 - Brivefen Brivefen hodnota požičaného tovaru", "", Nothing)
-        CreatePersistentDecimal(dict, GetType(tPripad), NameOf(tPripad.HodnotaZapoziciekSklad04), "Sklad 54 - WELBENEX hodnota požičaného tovaru", "", Nothing)
+        CreatePersistentDecimal(dict, GetType(tPripad), "HodnotaZapoziciekSklad01", "Sklad 51 - ZENVOLOR hodnota požičaného tovaru", "", Nothing)
+        CreatePersistentDecimal(dict, GetType(tPripad), "HodnotaZapoziciekSklad02", "Sklad 52 - DOKA hodnota požičaného tovaru", "", Nothing)
+        CreatePersistentDecimal(dict, GetType(tPripad), "HodnotaZapoziciekSklad03", "Sklad 53 - Brivefen Brivefen hodnota požičaného tovaru", "", Nothing)
+        CreatePersistentDecimal(dict, GetType(tPripad), "HodnotaZapoziciekSklad04", "Sklad 54 - WELBENEX hodnota požičaného tovaru", "", Nothing)
         Dim text As String = "HodnotaZapoziciekSklad01 + HodnotaZapoziciekSklad02 + HodnotaZapoziciekSklad03 + HodnotaZapoziciekSklad04"
         ' Sums the four loan values over every tPripad whose Organizacia is this organization;
         ' ^.Oid refers to the outer tOrganizacia. Any further warehouse field must also be added
@@ -201,11 +201,11 @@ Partial Public Class AplikaciaDataEcosun
         propInfo.AddAttribute(New DXDisplayNameAttribute(GetType(tNastaveniaOasisGlobal), NameOf(EcoSunDataRes), NameOf(tNastaveniaOasisGlobal.TestovaciMail), "Čísla skladov, pre ktoré sa nebude kontrolovať množstvo na skladových pozíciách (oddelené bodkočiarkou)."))
 
         Dim polfs As XPClassInfo = dict.GetClassInfo(GetType(tPolFS))
-        Dim mi_SkladPozicieProti As XPMemberInfo = polfs.FindMember(NameOf(tPolFS.SkladPozicieProti))
+        Dim mi_SkladPozicieProti As XPMemberInfo = polfs.FindMember("SkladPozicieProti")
         ' FindMember returns Nothing when the member is not defined, and only then is it created
         ' here.
         If mi_SkladPozicieProti Is Nothing Then
-            mi_SkladPozicieProti = polfs.CreateMember(NameOf(tPolFS.SkladPozicieProti), GetType(tSkladovaPozicia))
+            mi_SkladPozicieProti = polfs.CreateMember("SkladPozicieProti", GetType(tSkladovaPozicia))
         End If
 
         Dim zoznamSkladov As String = Path.Combine(SpolocneAppData.CestaZdrojaDLL, "ZoznamSkladov.txt")
@@ -246,10 +246,10 @@ Partial Public Class AplikaciaDataEcosun
         End If
 
         ' Stored string of at most 100 characters.
-        Me.CreatePersistentString(dict, GetType(tDokladODPFV), NameOf(tDokladODPFV.Balenia), "Kategórie pre balenia", "", 100, Nothing)
+        Me.CreatePersistentString(dict, GetType(tDokladODPFV), "Balenia", "Kategórie pre balenia", "", 100, Nothing)
 
-        Me.CreatePersistentBoolean(dict, GetType(tDokladTyp), NameOf(tDokladTyp.PreEshop), "Typ určený pre E-shop", "", Nothing)
-        Me.CreatePersistentBoolean(dict, GetType(tSablonaMail), NameOf(tSablonaMail.TeloZTypu), "Telo šablóny z typu", "", Nothing)
+        Me.CreatePersistentBoolean(dict, GetType(tDokladTyp), "PreEshop", "Typ určený pre E-shop", "", Nothing)
+        Me.CreatePersistentBoolean(dict, GetType(tSablonaMail), "TeloZTypu", "Telo šablóny z typu", "", Nothing)
 
     End Sub
 
@@ -271,12 +271,12 @@ Partial Public Class AplikaciaDataEcosun
 
     Private Sub UpravEvmeviaDict(dict As XPDictionary)
         ' The same member with the same caption and length is also created in UpravSelranorDict.
-        CreatePersistentString(dict, GetType(tPol), NameOf(tPol.PovodADruhCeny), "Pôvod a druh ceny", "", 100, Nothing)
-        CreatePersistentInteger(dict, GetType(tPol), NameOf(tPol.BolaUplatnenaOdberZlava), "Bola uplatnená odberateľská zľava", "", Nothing)
+        CreatePersistentString(dict, GetType(tPol), "PovodADruhCeny", "Pôvod a druh ceny", "", 100, Nothing)
+        CreatePersistentInteger(dict, GetType(tPol), "BolaUplatnenaOdberZlava", "Bola uplatnená odberateľská zľava", "", Nothing)
     End Sub
 
     Private Sub UpravSelranorDict(dict As XPDictionary)
-        CreatePersistentString(dict, GetType(tPol), NameOf(tPol.PovodADruhCeny), "Pôvod a druh ceny", "", 100, Nothing)
+        CreatePersistentString(dict, GetType(tPol), "PovodADruhCeny", "Pôvod a druh ceny", "", 100, Nothing)
     End Sub
 
     Private Sub UpravObvofenDict(dict As XPDictionary)
@@ -287,7 +287,7 @@ Partial Public Class AplikaciaDataEcosun
         propInfo.AddAttribute(New DXDisplayNameAttribute(GetType(tNastaveniaOasisGlobal), NameOf(EcoSunDataRes), NameOf(tNastaveniaOasisGlobal.IcoPelvinoCZ), "URL adresa pre produkčný server Oasybri API"))
 
 
-        Me.CreatePersistentBoolean(dict, GetType(tKatalog), NameOf(tKatalog.PovoliDokladSNulovouDph), "Povoliť uložiť doklad s 0% DPH", "", New List(Of Attribute) From {
+        Me.CreatePersistentBoolean(dict, GetType(tKatalog), "PovoliDokladSNulovouDph", "Povoliť uložiť doklad s 0% DPH", "", New List(Of Attribute) From {
                 New HromadnaZmenaPovolenaAttribute("", False, Nothing, Nothing, False, "Oid")
             })
     End Sub
@@ -325,9 +325,9 @@ Partial Public Class AplikaciaDataEcosun
         Dim tPripadInfo As XPClassInfo = dict.GetClassInfo(GetType(tPripad))
         ' Same guard: an existing PoradoveCisloZaznamu is left as it is, without the caption
         ' below.
-        If tPripadInfo.FindMember(NameOf(tPripad.PoradoveCisloZaznamu)) Is Nothing Then
-            Dim mi_PoradoveCislo As XPCustomMemberInfo = tPripadInfo.CreateMember(NameOf(tPripad.PoradoveCisloZaznamu), GetType(Integer))
-            mi_PoradoveCislo.AddAttribute(New DXDisplayNameAttribute(GetType(tPripad), NameOf(EcoSunDataRes), NameOf(tPripad.PoradoveCisloZaznamu), "Poradové číslo záznamu"))
+        If tPripadInfo.FindMember("PoradoveCisloZaznamu") Is Nothing Then
+            Dim mi_PoradoveCislo As XPCustomMemberInfo = tPripadInfo.CreateMember("PoradoveCisloZaznamu", GetType(Integer))
+            mi_PoradoveCislo.AddAttribute(New DXDisplayNameAttribute(GetType(tPripad), NameOf(EcoSunDataRes), "PoradoveCisloZaznamu", "Poradové číslo záznamu"))
         End If
 
 

@@ -66,7 +66,7 @@ Public NotInheritable Class MailyEcoSun
     Public Shared Function Posli(pKomu As Object, pKopia As Object, pSkrytaKopia As Object, pPredmet As String, pTelo As String,
                                  Optional pFormat As eMailyFormatTela = eMailyFormatTela.Html,
                                  Optional pSposob As eMailySposobOdoslania = Nothing,
-                                 Optional pPrilohy As FileInfo() = Nothing) As Boolean
+                                 Optional pPrilohy As System.IO.FileInfo() = Nothing) As Boolean
         Return PosliVratVysledok(pKomu, pKopia, pSkrytaKopia, pPredmet, pTelo, pFormat, pSposob, pPrilohy).Uspech
     End Function
 
@@ -74,7 +74,7 @@ Public NotInheritable Class MailyEcoSun
     Public Shared Function PosliVratVysledok(pKomu As Object, pKopia As Object, pSkrytaKopia As Object, pPredmet As String, pTelo As String,
                                              Optional pFormat As eMailyFormatTela = eMailyFormatTela.Html,
                                              Optional pSposob As eMailySposobOdoslania = Nothing,
-                                             Optional pPrilohy As FileInfo() = Nothing) As (Uspech As Boolean, Sprava As String)
+                                             Optional pPrilohy As System.IO.FileInfo() = Nothing) As (Uspech As Boolean, Sprava As String)
         Try
             Using sprava = VytvorSpravu(pKomu, pKopia, pSkrytaKopia, pPredmet, pTelo, pFormat, pPrilohy)
                 If sprava.To.Count = 0 AndAlso sprava.CC.Count = 0 AndAlso sprava.Bcc.Count = 0 Then Return (False, "Nie je zadaná adresa príjemcu")
@@ -94,7 +94,7 @@ Public NotInheritable Class MailyEcoSun
     Public Shared Function PosliSynchronneVratVysledok(pKomu As Object, pKopia As Object, pSkrytaKopia As Object, pPredmet As String, pTelo As String,
                                                        Optional pFormat As eMailyFormatTela = eMailyFormatTela.Html,
                                                        Optional pSposob As eMailySposobOdoslania = Nothing,
-                                                       Optional pPrilohy As FileInfo() = Nothing) As (Uspech As Boolean, Sprava As String)
+                                                       Optional pPrilohy As System.IO.FileInfo() = Nothing) As (Uspech As Boolean, Sprava As String)
         Return PosliVratVysledok(pKomu, pKopia, pSkrytaKopia, pPredmet, pTelo, pFormat, pSposob, pPrilohy)
     End Function
 
@@ -105,7 +105,7 @@ Public NotInheritable Class MailyEcoSun
     Public Shared Function PosliNaPozadi(pKomu As Object, pKopia As Object, pSkrytaKopia As Object, pPredmet As String, pTelo As String,
                                          Optional pFormat As eMailyFormatTela = eMailyFormatTela.Html,
                                          Optional pSposob As eMailySposobOdoslania = Nothing,
-                                         Optional pPrilohy As FileInfo() = Nothing) As (Uspech As Boolean, Sprava As String)
+                                         Optional pPrilohy As System.IO.FileInfo() = Nothing) As (Uspech As Boolean, Sprava As String)
         If Adresy(pKomu).Count = 0 AndAlso Adresy(pKopia).Count = 0 AndAlso Adresy(pSkrytaKopia).Count = 0 Then Return (False, "Nie je zadaná adresa príjemcu")
         If String.IsNullOrEmpty(_server) Then Return (False, "Nie je nastavený SMTP server")
         Task.Run(Sub() PosliVratVysledok(pKomu, pKopia, pSkrytaKopia, pPredmet, pTelo, pFormat, pSposob, pPrilohy))
@@ -134,7 +134,7 @@ Public NotInheritable Class MailyEcoSun
     End Function
 
     Private Shared Function VytvorSpravu(pKomu As Object, pKopia As Object, pSkrytaKopia As Object, pPredmet As String, pTelo As String,
-                                         pFormat As eMailyFormatTela, pPrilohy As FileInfo()) As MailMessage
+                                         pFormat As eMailyFormatTela, pPrilohy As System.IO.FileInfo()) As MailMessage
         Dim sprava As New MailMessage()
         If Not String.IsNullOrEmpty(_odosielatelAdresa) Then sprava.From = New MailAddress(_odosielatelAdresa, If(_odosielatelMeno, String.Empty))
         For Each a In Adresy(pKomu) : sprava.To.Add(a) : Next
