@@ -140,7 +140,7 @@ Partial Public Class tNastaveniaOasisGlobal
                 Dim objSklad As tSklad = karta?.Sklad
                 ' A warehouse value other than Neurcene overrides both the user and the global
                 ' setting. A card with no warehouse falls through to them.
-                If objSklad IsNot Nothing AndAlso objSklad.PovolitZaporNaSklade <> eSkladPovolit.Neurcene Then
+                If objSklad IsNot Nothing AndAlso objSklad.PovolitZaporNaSklade <> eSkladPovolit.PodlaGlobalnehoNastavenia Then
                     Return objSklad.PovolitZaporNaSklade = eSkladPovolit.Povolené
                 Else
 
@@ -172,7 +172,7 @@ Partial Public Class tNastaveniaOasisGlobal
     ''' to Neurcene, falls back to the global ObjDoOkamzitehoStavu.
     ''' </summary>
     Public Function ObjDoOkamzitehoStavu2(ByVal sklad As tSklad) As Boolean
-        If sklad IsNot Nothing AndAlso sklad.ObjDoOkamzitehoStavu <> eSkladAnoNie.Neurcene Then
+        If sklad IsNot Nothing AndAlso sklad.ObjDoOkamzitehoStavu <> eSkladAnoNie.PodlaGlobalnehoNastavenia Then
             Return sklad.ObjDoOkamzitehoStavu = eSkladAnoNie.Áno
         Else
             Return Me.ObjDoOkamzitehoStavu
@@ -197,7 +197,7 @@ Partial Public Class tNastaveniaOasisGlobal
             Case ePovolitZaporNaKarte.PodlaGlobalnehoParametra
 
                 Dim objSklad As tSklad = karta.Sklad
-                If objSklad IsNot Nothing AndAlso objSklad.PovolitVydatNadDispStav <> eSkladPovolit.Neurcene Then
+                If objSklad IsNot Nothing AndAlso objSklad.PovolitVydatNadDispStav <> eSkladPovolit.PodlaGlobalnehoNastavenia Then
                     Return objSklad.PovolitVydatNadDispStav = eSkladPovolit.Povolené
                 Else
                     If Me.VydajNadDispOkamStavUziv Then
