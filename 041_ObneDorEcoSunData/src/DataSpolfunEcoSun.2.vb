@@ -68,7 +68,7 @@ Partial Public Class DataSpolfunEcoSun
     Private Shared Function VratOrganizaciuPodlaPlatidla(Uow As UnitOfWorkEcoSun, constID As String, constNazov As String, ZalozitAkNeexistuje As Boolean) As tOrganizacia
         ' Both the ID and the name must match, so an organisation whose name was edited is not
         ' found, and with the create flag a second one with the same ID is added.
-        Dim org As tOrganizacia = Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse($"({tOrganizacia.FLD_IdOrganizacie} = ?) And ({tOrganizacia.FLD_Nazov} = ?)", constID, constNazov))
+        Dim org As tOrganizacia = Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse($"({NameOf(tOrganizacia.IdOrganizacie)} = ?) And ({NameOf(tOrganizacia.Nazov)} = ?)", constID, constNazov))
         If org Is Nothing AndAlso ZalozitAkNeexistuje Then
             org = VratNovuOrganizaciu(Uow, constID, constNazov)
         End If
@@ -307,13 +307,13 @@ Partial Public Class DataSpolfunEcoSun
         ' Unless numbers must be unique across all warehouses, the maximum is taken only
         ' within the card's own warehouse.
         If Not pKarta.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.DuplicitaPLUVsetkySklady Then
-            Kriterium = CriteriaOperator.Parse($"{tKarta.FLD_Sklad} = ?", pKarta.Sklad.Oid)
+            Kriterium = CriteriaOperator.Parse($"{NameOf(tKarta.Sklad)} = ?", pKarta.Sklad.Oid)
         Else
             Kriterium = Nothing
         End If
         ' With no matching cards Max yields no value, which converts to 0, so the first number
         ' is 1. A highest number of 120 gives 121.
-        Return Convert.ToInt32(pKarta.Uow.Evaluate(Of tKarta)(CriteriaOperator.Parse($"Max({tKarta.FLD_CisloPLU})"), Kriterium)) + 1
+        Return Convert.ToInt32(pKarta.Uow.Evaluate(Of tKarta)(CriteriaOperator.Parse($"Max({NameOf(tKarta.CisloPLU)})"), Kriterium)) + 1
     End Function
 
 End Class

@@ -234,7 +234,7 @@ Partial Public Class InicializaciaPam
         ' zoznam.Load throws if the file is missing. Every child node must carry all the
         ' elements read below. A missing element gives Nothing from Item, and a non-numeric
         ' value fails CInt/CDec.
-        Dim GlobalParamPamXmlLokacia As String = lAplikaciaData.DajDefDataXml("GlobalParamPam")
+        Dim GlobalParamPamXmlLokacia As String = lAplikaciaData.DajDefDataXml("GlobalParamPam", EnumDefDir.DefData)
         Dim zoznam As New System.Xml.XmlDocument
 
         zoznam.Load(GlobalParamPamXmlLokacia)

@@ -183,7 +183,7 @@ Public Class KonverziaV345
             praznaPrehliadka.Zadanie = "Prázdna prehliadka"
             ' The activity type and the responsible user are both taken from this same unit of
             ' work, so the new object references objects of its own session.
-            praznaPrehliadka.PlanAktivita = DatoveFunkcieEcosun.GetTypAktivityByNazov(Konstanty.STR_TypUlohyPrehliadkyVtz, lUow)
+            praznaPrehliadka.PlanAktivita = DatoveFunkcieEcosun.GetTypAktivityByNazov(Konstanty.STR_TypUlohyPrehliadkyVtz, lUow, True)
             praznaPrehliadka.Zodpovedny = lAplikaciaData.AktualnyUzivatelFromUnit(lUow)
             praznaPrehliadka.SaveAndCommit()
         End If

@@ -32,7 +32,7 @@ Public Class KonverziaV3841
   ''' Drops single-column foreign keys from stock-document tables to tOsoba on Chystal or
   ''' Kontroloval. It also drops single-column indexes on those columns.
   ''' </summary>
-  Private Class OdstranenieVaziebOsob
+  Friend Class OdstranenieVaziebOsob
     Inherits KonverznePravidlo
 
     ''' <summary>
@@ -106,7 +106,7 @@ Public Class KonverziaV3841
       Return True
     End Function
 
-    Private Shared Sub OdstranObjekty(
+    Friend Shared Sub OdstranObjekty(
         uow As UnitOfWorkEcoSun,
         tabulky As HashSet(Of String),
         sql As String,

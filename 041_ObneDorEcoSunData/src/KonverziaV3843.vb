@@ -195,8 +195,8 @@ Partial Friend NotInheritable Class IndexyDokladFS
 
     ' Foreign keys are dropped before indexes because MySQL will not drop an index that a
     ' foreign key still needs.
-    OdstranObjekty(uow, nazvyTabuliek, sqlCudzieKluce, "FOREIGN KEY")
-    OdstranObjekty(uow, nazvyTabuliek, sqlIndexy, "INDEX")
+    KonverziaV3841.OdstranenieVaziebOsob.OdstranObjekty(uow, nazvyTabuliek, sqlCudzieKluce, "FOREIGN KEY")
+    KonverziaV3841.OdstranenieVaziebOsob.OdstranObjekty(uow, nazvyTabuliek, sqlIndexy, "INDEX")
   End Sub
 
   ''' <summary>
@@ -278,7 +278,7 @@ Partial Friend NotInheritable Class IndexyDokladFS
       nazvyTabuliek.Add($"tDokladFS_{aktualnyRok}")
     End If
 
-    Dim hlavneRoky As SortedDictionary(Of String, AppRok).KeyCollection =
+    Dim hlavneRoky As IEnumerable(Of String) =
         aplikaciaData.ROTDict?.HlavneRoky?.Keys
 
     If hlavneRoky IsNot Nothing Then

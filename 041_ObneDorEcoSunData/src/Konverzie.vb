@@ -711,7 +711,7 @@ Public Class KonverznePravidloZmena1
 
          Dim sadzby = From i In unitOfWork.Query(Of tDphSadzba)() Select i
          For Each itm In sadzby
-            If itm.Uroven = eDphUroven.Nedefinovaná Then
+            If itm.Uroven = CType(0, eDphUroven) Then
                itm.Uroven = eDphUroven.Prvá
             End If
          Next
