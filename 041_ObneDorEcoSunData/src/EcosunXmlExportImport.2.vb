@@ -17,10 +17,10 @@ Partial Public Class EcoSunXmlExportImport
         Using uow As New UnitOfWorkEcoSun(ADE)
             Dim tDokladyVysleTotoNeskor As List(Of tDoklad) = New List(Of tDoklad)
             For Each typ In TypyZaznamov
-                Dim podp = EcosunXmlBase.PodporovaneTypy.FirstOrDefault(Function(x) x.XmlType Is typ)
+                Dim podp = EcosunXmlBase.PodporovaneTypy.FirstOrDefault(Function(x) x.Type Is typ)
                 ' This throws for an unsupported type, so podp is never Nothing in the filters
                 ' below, which read podp.Item2.
-                If Not EcosunXmlBase.PodporovaneTypy.Any(Function(x) x.XmlType Is typ) Then
+                If Not EcosunXmlBase.PodporovaneTypy.Any(Function(x) x.Type Is typ) Then
                     Throw New Exception(GlobalDataError.VlastneErrory.ZobrazPozorNamiestoErrorASchovajStacktrace & "Neznámy typ záznamu pre export: " & typ.Name)
                 End If
                 Select Case Me.DruhOperacie
