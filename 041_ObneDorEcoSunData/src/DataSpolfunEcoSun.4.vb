@@ -162,7 +162,7 @@ Partial Public Class DataSpolfunEcoSun
             ' This mode needs EditUloha.Pripad to be set, because its Prilohy are read directly.
             ' Attachments whose temp file comes back Nothing are left out.
             For Each prilohaNORTEVIK As tPriloha In EditUloha.Pripad.Prilohy
-                Dim prilohaNORTEVIKSubor As System.IO.FileInfo = tWfs.PrilohaTempSubor(lAplikaciaData, prilohaNORTEVIK, "")
+                Dim prilohaNORTEVIKSubor As System.IO.FileInfo = OtvorPrilohu.PrilohaTempSubor(lAplikaciaData, prilohaNORTEVIK, "")
                 If prilohaNORTEVIKSubor IsNot Nothing Then ZoznamSuborov.Add(prilohaNORTEVIKSubor)
             Next
             ' With ZoznamSuborov empty this declares Subory(-1), which is an empty array, so the
@@ -192,7 +192,7 @@ Partial Public Class DataSpolfunEcoSun
                 Dim prilohaNORTEVIKSubor As System.IO.FileInfo = DataSpolFun.UrobSosSubor(EditUloha)
                 ZoznamSuborov.Add(prilohaNORTEVIKSubor)
                 For Each prilohaNORTEVIK As tPriloha In EditUloha.Prilohy
-                    Dim prilohaNORTEVIKSuborx As System.IO.FileInfo = tWfs.PrilohaTempSubor(lAplikaciaData, prilohaNORTEVIK, "")
+                    Dim prilohaNORTEVIKSuborx As System.IO.FileInfo = OtvorPrilohu.PrilohaTempSubor(lAplikaciaData, prilohaNORTEVIK, "")
                     If prilohaNORTEVIKSuborx IsNot Nothing Then ZoznamSuborov.Add(prilohaNORTEVIKSuborx)
                 Next
 
