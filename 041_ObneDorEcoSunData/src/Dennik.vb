@@ -10,6 +10,9 @@ Imports DevExpress.Data.Filtering.Helpers
 ''' </summary>
 <TypTabulkyAttribute(TypTabulkyAttribute.Ciselnik.Ciselnik), AplikaciaAttribute(eAplikaciaTyp.EcoSun), NazovTabulkyAttribute("Šablóna denníka", "Šablóny denníka"), ZachovatPriCisteniAttribute(eZachovat.Zachovat)>
 Partial Public Class tDennikSablona : Inherits tDennikBase
+    Private _DennikDoklad As tDennikDokladSablona
+    Private _dPH As tDphNedanova
+    Public FuncAktualizujUI As Action = Nothing
     <Association("denniksab-dokladsab")>
     Public Property DennikDoklad As tDennikDokladSablona
         Get
@@ -109,6 +112,19 @@ End Class
 ''' </summary>
 <TypTabulkyAttribute(TypTabulkyAttribute.Ciselnik.Tranzakcne), AplikaciaAttribute(eAplikaciaTyp.EcoSun), NazovTabulkyAttribute("Položka denníka", "Položky denníka")> _
 Partial Public Class tDennik : Inherits tDennikBase
+    Private _DennikDoklad As tDennikDoklad
+    Private _ManualnaKontaciaPol As tManualnaKontaciaPol
+    Private _zaznam As String
+    Private _zaz_dph As String
+    Private _dPH As tDph
+    Private _agenda As eDennikAgenda
+    Private _Modul As eDennikModul
+    Private _Davka As Long
+    Private _Generovane As Date
+    Private _Generoval As tUzivatel
+    Private _nazovPolozkyPreTlac As String
+    Public NekontrolovatCiBolGenerovany As Boolean = False
+    Public FuncAktualizujUI As Action = Nothing
 
     <IndexedAttribute(), NekopirovatAttribute()> _
     Public Property ManualnaKontaciaPol As tManualnaKontaciaPol

@@ -399,8 +399,23 @@ Public MustInherit Class tDennikBase
         End Get
     End Property
 
-    Public MustOverride ReadOnly Property DruhDokladu() As tDruhUctDokladu Implements iPolSaldo.DruhDokladu
-    Public MustOverride ReadOnly Property CisloDokladu() As Long Implements iPolSaldo.CisloDokladu
+    Public ReadOnly Property DruhDokladu() As tDruhUctDokladu Implements iPolSaldo.DruhDokladu
+        Get
+            Return IDruhDokladu
+        End Get
+    End Property
+    Public Overridable ReadOnly Property CisloDokladu() As Long Implements iPolSaldo.CisloDokladu
+        Get
+            Return ICisloDokladu
+        End Get
+    End Property
+    ''' <summary>The subclass's own DruhDokladu/CisloDokladu, read through the base (a subclass overrides CisloDokladu or ICisloDokladu).</summary>
+    Public MustOverride ReadOnly Property IDruhDokladu() As tDruhUctDokladu
+    Public Overridable ReadOnly Property ICisloDokladu() As Long
+        Get
+            Return CisloDokladu
+        End Get
+    End Property
 
     ''' <summary>
     ''' These auto-properties are not persisted.
