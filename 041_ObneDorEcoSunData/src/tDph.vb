@@ -298,7 +298,7 @@ Public Class tDph
     ''' Nemá zmysel ukladat do DB, vždy načítam živé.
     ''' Vrati DPH v nasledujucom roku.
     ''' </summary>
-    Default Public ReadOnly Property DphDalsiRok(Optional force As Boolean = False) As tDph
+    Public ReadOnly Property DphDalsiRok(Optional force As Boolean = False) As tDph
         Get
             ' The next-year line is loaded only once per instance. The loaded flag is set
             ' before the PrenosDphRok check, so after a first call without force, later calls

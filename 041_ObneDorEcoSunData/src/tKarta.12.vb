@@ -290,7 +290,7 @@ Partial Public Class tKarta
     <GroupField("Výroba")>
     Public ReadOnly Property VyrobokCena As Decimal
         Get
-            Return Me(1)
+            Return VyrobokCena(1)
         End Get
     End Property
 
@@ -427,7 +427,7 @@ Partial Public Class tKarta
     ''' Example: material 100, non-stock 20, labour 50 and OPN and VR coefficients of 0.2 and 0.1
     ''' give 100 + 20 + 50 + 10 + 5 = 185.
     ''' </summary>
-    Default Public ReadOnly Property VyrobokCena(pocet As Decimal) As Decimal
+    Public ReadOnly Property VyrobokCena(pocet As Decimal) As Decimal
         Get
             Return VyrobokCenaMaterial(pocet) + VyrobokCenaNeskladove + VyrobokCenaPrace(pocet) + VyrobokOPN(pocet) + VyrobokVR(pocet)
         End Get

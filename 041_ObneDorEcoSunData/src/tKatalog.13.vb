@@ -2,15 +2,6 @@ Partial Public Class tKatalog
 	Inherits XpoEcoSunStav
 	Implements IOasisCeny, IStromKategorii
 
-	''' <summary>
-	''' Explicit spaced values stay fixed if members are reordered and leave room to insert new
-	''' ones between.
-	''' </summary>
-	Public Enum eVariantTyp
-		Ziadny = 0
-		Sumarny = 10
-		[Variant] = 20
-	End Enum
 
 End Class
 

@@ -12,14 +12,6 @@ Partial Public MustInherit Class tPol
 
 
 
-    Public Property Vydaj_mj As Decimal Implements iPolDPH.Vydaj_mj
-        Get
-            Return _vydaj_mj
-        End Get
-        Set(value As Decimal)
-            SetPropertyValue(Of Decimal)("Vydaj_mj", _vydaj_mj, value)
-        End Set
-    End Property
     <DXDisplayName(GetType(tPol), "EcoSunDataRes", "Prijem_mj", "Príjem MJ"), GroupField("Príjem a výdaj")>
     <FormatField(eFormatField.Mnozstvo)>
     Public Property Prijem_mj As Decimal

@@ -5,7 +5,7 @@ Imports ObneDor.Fw.Data
 ''' Posting template for bank statement items. The bank, symbol, IBAN and credit/debit fields narrow
 ''' which items it matches. PredkontaciaPU or PredkontaciaJU supplies the posting itself.
 ''' </summary>
-<Aplikacia(eAplikaciaTyp.EcosunRocna), TypTabulky(TypTabulkyAttribute.Ciselnik), NazovTabulky("Prekontácia HB", "Prekontácie HB")>
+<Aplikacia(eAplikaciaTyp.EcosunRocna), TypTabulky(TypTabulkyAttribute.Ciselnik.Ciselnik), NazovTabulky("Prekontácia HB", "Prekontácie HB")>
 Public Class tPredkontaciaHB
     Inherits XpoEcoSunRocna
 

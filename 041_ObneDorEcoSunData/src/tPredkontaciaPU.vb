@@ -5,7 +5,7 @@ Imports ObneDor.Fw.Data
 ''' Cash-desk posting template. Changing PV or DphSadzba recomputes ZjednodusenyDoklad and ERP, so
 ''' those two flags follow the movement direction and the VAT rate.
 ''' </summary>
-<Aplikacia(eAplikaciaTyp.EcosunRocna), TypTabulky(TypTabulkyAttribute.Ciselnik), NazovTabulky("Predkontácia PU", "Predkontácie PU")>
+<Aplikacia(eAplikaciaTyp.EcosunRocna), TypTabulky(TypTabulkyAttribute.Ciselnik.Ciselnik), NazovTabulky("Predkontácia PU", "Predkontácie PU")>
 Public Class tPredkontaciaPU
     Inherits XpoEcoSunRocna
 
