@@ -6,11 +6,6 @@ Imports ObneDor.Fw.Base.SQL
 Partial Public Class ImportJRS
     Implements IDisposable
 
-    ''' <summary>
-    ''' infoValue carries the event code (-1, -2 or -3), and infoPOcet carries the total or the
-    ''' running count.
-    ''' </summary>
-    Public Delegate Sub InformujEventHandler(info1 As String, info2 As String, info3 As String, infoValue As Integer, infoPOcet As Integer)
 
     ''' <summary>
     ''' Codes other than these six leave the contract kind unchanged.

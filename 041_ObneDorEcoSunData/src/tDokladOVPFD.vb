@@ -41,7 +41,7 @@ Public Class tDokladOVPFD
     ''' </summary>
     ''' <returns></returns>
     <GroupField("Príznaky")>
-    <System.ComponentModel.DXDisplayName(GetType(tDokladPE), NameOf(EcoSunDataRes), NameOf(KartyZaDodavatela), "Filtrovať karty za dod.")>
+    <System.ComponentModel.DXDisplayName(GetType(tDokladPE), "EcoSunDataRes", NameOf(KartyZaDodavatela), "Filtrovať karty za dod.")>
     Public Property KartyZaDodavatela As Boolean
         Get
             Return Me._kartyZaDodavatela
@@ -55,7 +55,7 @@ Public Class tDokladOVPFD
     ''' Suvisiaca objednavka OV 
     ''' </summary>
     <Size(50)>
-    <System.ComponentModel.DXDisplayName(GetType(tDokladPE), NameOf(EcoSunDataRes), NameOf(VS_OBJV), "Číslo OBJ od dodávateľa")>
+    <System.ComponentModel.DXDisplayName(GetType(tDokladPE), "EcoSunDataRes", NameOf(VS_OBJV), "Číslo OBJ od dodávateľa")>
     Public Property VS_OBJV() As String
         Get
             Return _VS_OBJV
@@ -66,7 +66,7 @@ Public Class tDokladOVPFD
     End Property
 
     <Size(50)>
-    <System.ComponentModel.DXDisplayName(GetType(tDokladPE), NameOf(EcoSunDataRes), NameOf(DatumVyzdvihnutia), "Dátum vyzdvihnutia")>
+    <System.ComponentModel.DXDisplayName(GetType(tDokladPE), "EcoSunDataRes", NameOf(DatumVyzdvihnutia), "Dátum vyzdvihnutia")>
     Public Property DatumVyzdvihnutia() As Date
         Get
             Return _DatumVyzdvihnutia
@@ -116,7 +116,7 @@ Public Class tDokladOVPFD
 
     <NonPersistent>
     <ShowInGrid(InGrid.Possible)>
-    <System.ComponentModel.DXDisplayName(GetType(tDokladOVPFD), NameOf(EcoSunDataRes), NameOf(CisloDokladuPreScan), "Číslo dokladu pre skener")>
+    <System.ComponentModel.DXDisplayName(GetType(tDokladOVPFD), "EcoSunDataRes", NameOf(CisloDokladuPreScan), "Číslo dokladu pre skener")>
     <GroupField("Čísla")>
     Public Overrides ReadOnly Property CisloDokladuPreScan As String
         Get

@@ -356,7 +356,7 @@ Partial Public Class tKarta
         Return pKarta
     End Function
 
-    Public Function Kopia(ByVal pExistujuciKatalog As tKatalog, ByVal pSklad As tSklad) As XPObjectObneDor
+    Public Overloads Function Kopia(ByVal pExistujuciKatalog As tKatalog, ByVal pSklad As tSklad) As XPObjectObneDor
         Dim pKarta As tKarta = MyBase.Kopia
         pKarta.Katalog = pExistujuciKatalog
         pKarta.Sklad = pSklad

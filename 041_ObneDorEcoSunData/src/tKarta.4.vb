@@ -9,6 +9,10 @@ Partial Public Class tKarta
     Inherits XpoEcoSunStav
 
     Implements IOasisCeny
+
+    ' Rights (OpravnenieStlpca) the price columns are shown under.
+    Friend Const VidietPredajneCeny As String = "VidietPredajneCeny"
+    Friend Const VidietMarzuANDVidietPredajneCeny As String = "VidietMarzuANDVidietPredajneCeny"
 #Region "atributy"
 
     ''' <summary>

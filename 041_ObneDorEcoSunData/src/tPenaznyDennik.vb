@@ -175,7 +175,7 @@ Partial Public Class tPenaznyDennik
     Private _hS As tHS
     <DXDisplayName(GetType(tPenaznyDennik), "EcoSunDataRes", "HS", "HS"),
      HromadnaZmenaPovolena("Cislo", False, Nothing, Nothing, False, "Oid")>
-    Public Property HS As tHS
+    Public Property HS As tHS Implements iPolSaldo.HS
         Get
             Return _hS
         End Get
@@ -186,7 +186,7 @@ Partial Public Class tPenaznyDennik
 
     Private _zakazka As tPripad
     <DXDisplayName(GetType(tPenaznyDennik), "EcoSunDataRes", "Zakazka", "Zákazka")>
-    Public Property Zakazka As tPripad
+    Public Property Zakazka As tPripad Implements iPolSaldo.Zakazka
         Get
             Return _zakazka
         End Get

@@ -67,4 +67,10 @@ Public Class tTlacakNepohyblveZasoby
         End Get
     End Property
 #End Region
+
+    Public Overrides ReadOnly Property LogString As String
+        Get
+            Return CisloSkladu & " " & CisloPolozky
+        End Get
+    End Property
 End Class
