@@ -31,8 +31,8 @@ Public Class tPolPDF
     End Get
   End Property
 
-  <DisplayName(GetType(tPolPDF), "EcoSunDataRes", "ColnySadzobnik"), Prepojenie("", False, 0, False, False)>
-  <HromadnaZmenaPovolena(True)>
+  <DXDisplayName(GetType(tPolPDF), "EcoSunDataRes", "ColnySadzobnik"), Prepojenie("", False, 0, False, False)>
+  <HromadnaZmenaPovolena()>
   Public Property ColnySadzobnik As tColnySadzobnik
 
   ''' <summary>

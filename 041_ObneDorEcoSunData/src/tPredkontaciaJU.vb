@@ -14,7 +14,7 @@ Imports ObneDor.Fw.Data
 <Aplikacia(eAplikaciaTyp.Ucto)>
 <TypTabulky(TypTabulkyAttribute.Ciselnik.Karty)>
 <NazovTabulky("Predkontácia JU", "Predkontácie JU")>
-<KeyPropertyForImportAttribute(NameOf(Kod))>
+<KeyPropertyForImportAttribute("Kod")>
 Public Class tPredkontaciaJU : Inherits XpoEcoSunRocna
     <NonPersistent>
     Public Shared EditForm As Type
