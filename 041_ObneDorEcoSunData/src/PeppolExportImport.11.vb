@@ -253,7 +253,7 @@ Public Class PlatobnyTerminalAXA
         End If
     End Function
     '
-    Public Function Platba(pCiastka As Decimal, ByRef pTlacObchodnik As String, ByRef pTlacZakaznik As String) As (uspech As Boolean, ErrorText As String) Implements iPlatobnyTerminal.Platba
+    Public Function Platba(pCiastka As Decimal, ByRef pTlacObchodnik As String, ByRef pTlacZakaznik As String) As (ok As Boolean, id_transakcie As String) Implements iPlatobnyTerminal.Platba
         pTlacObchodnik = String.Empty
         pTlacZakaznik = String.Empty
         If Axa Is Nothing Then Return (False, Nothing)
@@ -292,7 +292,7 @@ Public Class PlatobnyTerminalAXA
         '
         Return (cUspech, Nothing)
     End Function
-    Public Function Vratenie(pCiastka As Decimal, ByRef pTlacObchodnik As String, ByRef pTlacZakaznik As String) As (uspech As Boolean, ErrorText As String) Implements iPlatobnyTerminal.Vratenie
+    Public Function Vratenie(pCiastka As Decimal, ByRef pTlacObchodnik As String, ByRef pTlacZakaznik As String) As (ok As Boolean, chyba As String) Implements iPlatobnyTerminal.Vratenie
         pTlacObchodnik = String.Empty
         pTlacZakaznik = String.Empty
         If Axa Is Nothing Then Return (False, Nothing)
@@ -327,7 +327,7 @@ Public Class PlatobnyTerminalAXA
     '
     Public Function KopiaPotvrdenia(pIdTrpIdTransakcie As String,
                                     pNetlacitAleLenZobrazit As Boolean,
-                                    ByRef pOutputPreZobrazenie As String) As (uspech As Boolean, ErrorText As String) Implements iPlatobnyTerminal.KopiaPotvrdenia
+                                    ByRef pOutputPreZobrazenie As String) As (ok As Boolean, chyba As String) Implements iPlatobnyTerminal.KopiaPotvrdenia
         Throw New Exception($"{VlastneErrory.ZobrazPozorNamiestoErrorASchovajStacktrace}Pre terminál AXASOFT nie je kópia potvrdenia podporovaná")
     End Function
     '

@@ -3,7 +3,6 @@ Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraEditors
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
-Imports saxon = net.sf.saxon
 Imports System.Net.Http
 Imports System.Net.Http.Json
 Imports TaxisDrvAPI
