@@ -51,7 +51,7 @@ Public Class UctZavierka
                                           ByVal pCisloRiadku As Decimal,
                                           ByVal pPopisRiadku As String, ByVal pPopisRiadkuEN As String, ByVal pPopisRiadkuDE As String,
                                           ByVal pVykaz As eUctZavVykaz,
-                                          ByVal pZaradenie As eUctZavZaradenie, ByVal XmlPathTag As String, ByVal pLenText As Boolean) As tUctZavDefiniciaRiadok
+                                          ByVal pZaradenie As eUctZavZaradenie, ByVal XmlPathTag As String, Optional ByVal pLenText As Boolean = False) As tUctZavDefiniciaRiadok
 
         ' Rows are matched by PorCislo and Vykaz, so rerunning a definition updates the existing
         ' row instead of adding a duplicate; CisloRiadku can change freely.
@@ -79,8 +79,8 @@ Public Class UctZavierka
 
     Protected Sub VytvorDetailRiadkuUctZav(ByVal riadok As tUctZavDefiniciaRiadok,
                                          ByVal lUcet As String, ByVal lPopis As String,
-                                         ByVal Funkcia As eFunkcia, ByVal lUplatnit As eUplatnitPodlaZnamienka,
-                                          ByVal lStlpec As eUctZavStlpec, Optional ByVal hs As String = "", Optional ByVal lSposobNapoctu As eUctZavNapocet = eUctZavNapocet.Zostatok, Optional ppercento As Decimal = 100)
+                                         Optional ByVal Funkcia As eFunkcia = eFunkcia.Plus, Optional ByVal lUplatnit As eUplatnitPodlaZnamienka = eUplatnitPodlaZnamienka.Vždy,
+                                          Optional ByVal lStlpec As eUctZavStlpec = eUctZavStlpec.Brutto, Optional ByVal hs As String = "", Optional ByVal lSposobNapoctu As eUctZavNapocet = eUctZavNapocet.Zostatok, Optional ppercento As Decimal = 100)
 
         ' Without hs, the first detail for the account is reused whatever its HS is.
         Dim detail As tUctZavDefiniciaDetail = CType(riadok.Detaily.NajdiObjekt(CriteriaOperator.Parse("Riadok=? and Ucet=?", riadok, lUcet)), tUctZavDefiniciaDetail)
@@ -110,8 +110,8 @@ Public Class UctZavierka
 
     Protected Sub VytvorDetailRiadkuUctZavRiadkom(ByVal riadok As tUctZavDefiniciaRiadok,
                                                 ByVal lOdCisla As Decimal, ByVal lDoCisla As Decimal, ByVal lPopis As String,
-                                                ByVal Funkcia As eFunkcia, ByVal lUplatnit As eUplatnitPodlaZnamienka,
-                                                 ByVal lStlpec As eUctZavStlpec, Optional ByVal lSposobNapoctu As eUctZavNapocet = eUctZavNapocet.Zostatok)
+                                                Optional ByVal Funkcia As eFunkcia = eFunkcia.Plus, Optional ByVal lUplatnit As eUplatnitPodlaZnamienka = eUplatnitPodlaZnamienka.Vždy,
+                                                 Optional ByVal lStlpec As eUctZavStlpec = eUctZavStlpec.Brutto, Optional ByVal lSposobNapoctu As eUctZavNapocet = eUctZavNapocet.Zostatok)
 
         ' Range details are keyed by both row numbers, e.g. 10 to 25 and 10 to 30 are two separate
         ' details.

@@ -69,7 +69,7 @@ Public Class VykazDPH : Implements IDisposable
     ''' <summary>
     ''' UrovenDPH defaults to Prvá when the caller leaves it out.
     ''' </summary>
-    Protected Sub VytvorDetailRiadkuDPH(riadok As tDphDefiniciaVykazRiadok, Plnenie As String, DphCast As eDphCast, Funkcia As eFunkcia, TypDph As eDphTyp, Dobropis As Boolean, Koeficient As Boolean, Samozdanenie As Boolean, Optional UrovenDPH As eDphUroven = eDphUroven.Prvá)
+    Protected Sub VytvorDetailRiadkuDPH(riadok As tDphDefiniciaVykazRiadok, Plnenie As String, DphCast As eDphCast, Funkcia As eFunkcia, TypDph As eDphTyp, Optional Dobropis As Boolean = False, Optional Koeficient As Boolean = False, Optional Samozdanenie As Boolean = False, Optional UrovenDPH As eDphUroven = eDphUroven.Prvá)
 
 
         ' Every stored value except Funkcia is part of the match. Running again with a

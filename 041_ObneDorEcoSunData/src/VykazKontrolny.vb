@@ -48,7 +48,7 @@ Public Class VykazKontrolny : Implements IDisposable
     Protected Overridable Sub VytvorRiadky()
     End Sub
 
-    Protected Function VytvorRiadokKV(CisloRiadku As String, PopisRiadku As String, UplatnitPodlaZnamienka As eUplatnitPodlaZnamienka, NOodpocitany As Boolean) As tKontrolnyDefiniciaVykazRiadok
+    Protected Function VytvorRiadokKV(CisloRiadku As String, PopisRiadku As String, Optional UplatnitPodlaZnamienka As eUplatnitPodlaZnamienka = eUplatnitPodlaZnamienka.Vždy, Optional NOodpocitany As Boolean = False) As tKontrolnyDefiniciaVykazRiadok
         ' Found by row number within this definition, so a second call with the same number
         ' updates that row.
         Dim Riadok As tKontrolnyDefiniciaVykazRiadok = Vykaz.KvRiadky.NajdiObjekt(CriteriaOperator.Parse("Riadok=?", CisloRiadku))
@@ -76,7 +76,7 @@ Public Class VykazKontrolny : Implements IDisposable
 
     End Sub
 
-    Protected Sub VytvorDetailRiadkuKV(riadok As tKontrolnyDefiniciaVykazRiadok, Plnenie As String, Funkcia As eFunkcia, TypDph As eDphTyp, Dobropis As Boolean, Koeficient As Boolean, Samozdanenie As Boolean, Obcan As Boolean, ZjednodusenyDoklad As Boolean, ERP As Boolean)
+    Protected Sub VytvorDetailRiadkuKV(riadok As tKontrolnyDefiniciaVykazRiadok, Plnenie As String, Funkcia As eFunkcia, TypDph As eDphTyp, Optional Dobropis As Boolean = False, Optional Koeficient As Boolean = False, Optional Samozdanenie As Boolean = False, Optional Obcan As Boolean = False, Optional ZjednodusenyDoklad As Boolean = False, Optional ERP As Boolean = False)
 
 
         ' Koeficient and Samozdanenie are not part of the match. Two calls that differ only in
