@@ -1086,7 +1086,7 @@ Public Class ImportVfp
 
     End Function
 
-    Public Sub ImportPriebeh(info1 As String, info2 As String, info3 As String, infoValue As Integer, Cancel As Boolean, Progress2 As Boolean)
+    Public Sub ImportPriebeh(info1 As String, Optional info2 As String = "", Optional info3 As String = "", Optional infoValue As Integer = 0, Optional Cancel As Boolean = False, Optional Progress2 As Boolean = False)
         RaiseEvent ImportPriebehEvent(info1, info2, info3, infoValue, Cancel, Progress2)
     End Sub
 

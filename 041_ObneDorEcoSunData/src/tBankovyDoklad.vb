@@ -670,6 +670,7 @@ Public Class tBankovyDoklad
 
 #Region "Kontacie"
 
+    Private _Kontacie As XPCollectionSun(Of tKontacia)
     Public ReadOnly Property Kontacie As XPCollectionSun(Of tKontacia)
         Get
 

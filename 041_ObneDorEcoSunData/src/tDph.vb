@@ -522,6 +522,7 @@ Public Class tDph
         If gd IsNot Nothing Then kon.CisloDokladu = gd.CisloDokladu
         Return kon
     End Function
+    Private _Kontacie As XPCollectionSun(Of tKontacia)
     Public ReadOnly Property Kontacie() As XPCollectionSun(Of tKontacia)
         Get
             If _Kontacie Is Nothing Then

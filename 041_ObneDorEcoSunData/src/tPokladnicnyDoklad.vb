@@ -743,6 +743,7 @@ koniec:
             Return GetKontacie
         End Get
     End Property
+    Private _Kontacie As XPCollectionSun(Of tKontacia)
     Public ReadOnly Property Kontacie As XPCollectionSun(Of tKontacia)
         Get
             If _Kontacie Is Nothing Then _Kontacie = New XPCollectionSun(Of tKontacia)(Uow, False)

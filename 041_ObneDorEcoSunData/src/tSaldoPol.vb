@@ -1497,6 +1497,7 @@ Partial Public Class tSaldoPol
     End Sub
 
 
+    Private _Kontacie As XPCollectionSun(Of tKontacia)
     Public ReadOnly Property Kontacie As XPCollectionSun(Of tKontacia)
         Get
             If _Kontacie Is Nothing Then
