@@ -22,6 +22,9 @@ Partial Public MustInherit Class GeneratorDavky
     ''' Filled by VytvorDennikDoklad in creation order; ZlucitDoklady relies on that order.
     ''' </summary>
     Protected DennikDoklady As XPCollectionSun(Of tDennikDoklad)
+    ' The postings the generators gather from all documents of a batch (financial and stock ones).
+    Protected kontaciaHromadna As XPCollectionSun(Of tKontacia)
+    Protected kontaciaSklHromadna As XPCollectionSun(Of tKontacia)
 
     Public CisloDokladu As Long
     Public Datum As Date
