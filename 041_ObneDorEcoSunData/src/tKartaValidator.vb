@@ -124,6 +124,12 @@ Partial Public Class tKartaValidator
 
 			Return True
 		End Function
+
+		''' <summary>A not deleted document line of the given kind stands on the card (as tKartaStavValidator checks it).</summary>
+		Private Shared Function ExistujePohyb(Of T)(karta As tKarta) As Boolean
+			Dim lPol As Object = karta.Uow.FindObject(GetType(T), CriteriaOperator.Parse("SkladKarta = ?", karta.Oid), True)
+			Return lPol IsNot Nothing AndAlso Not DirectCast(lPol, DevExpress.Xpo.PersistentBase).IsDeleted
+		End Function
 	End Class
 
 	Public Class ValidaciaSklad
