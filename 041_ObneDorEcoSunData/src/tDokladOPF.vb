@@ -143,7 +143,7 @@ Partial Public Class tDokladOPF
     <DXDisplayName(GetType(tDokladOPF), "EcoSunDataRes", NameOf(StavOBJ), "Stav objednávky")>
     <GroupField("Príznaky")>
     <Nekopirovat>
-    <HromadnaZmenaPovolena(ValuePole:="Oid")>
+    <HromadnaZmenaPovolena(aKeyName:="Oid")>
     Public Property StavOBJ As eStavObjednavky
         Get
             Return _stavOBJ
@@ -758,7 +758,7 @@ Partial Public Class tDokladOPF
     Private _PF As Boolean
     <Indexed>
     <DXDisplayName(GetType(tDokladOPF), "EcoSunDataRes", NameOf(PF), "PF")>
-    <HromadnaZmenaPovolena(ValuePole:="Oid")>
+    <HromadnaZmenaPovolena(aKeyName:="Oid")>
     Public Property PF As Boolean
         Get
             Return _PF

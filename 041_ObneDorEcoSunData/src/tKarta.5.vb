@@ -26,7 +26,7 @@ Partial Public Class tKarta
 	''' </summary>
 	<ObneDor.Fw.Data.ShowInGrid(InGrid.Vsetky)>
 	<ObneDor.Fw.Data.GroupField("Predajné Ceny|Cena 1")>
-	<ObneDor.Fw.Data.HromadnaZmenaPovolena(ValuePole:="Oid")>
+	<ObneDor.Fw.Data.HromadnaZmenaPovolena(FmColName:="Oid")>
 	<DXDisplayName(GetType(tKarta), "EcoSunDataRes", "DruhCeny1", "Druh ceny N 1")>
 	Public Property DruhCeny1Neviazana As eDruhCeny
 		Get
@@ -176,7 +176,7 @@ Partial Public Class tKarta
 	End Property
 
 
-	<ObneDor.Fw.Data.HromadnaZmenaPovolena(ValuePole:="Oid")>
+	<ObneDor.Fw.Data.HromadnaZmenaPovolena(FmColName:="Oid")>
 	<DXDisplayName(GetType(tKarta), "EcoSunDataRes", "DruhCeny2", "Druh ceny N 2")>
 	<ObneDor.Fw.Data.GroupField("Predajné Ceny|Cena 2")>
 	<ShowInGrid(InGrid.Vsetky)>
@@ -311,7 +311,7 @@ Partial Public Class tKarta
 		End Get
 	End Property
 
-	<ObneDor.Fw.Data.HromadnaZmenaPovolena(ValuePole:="Oid")>
+	<ObneDor.Fw.Data.HromadnaZmenaPovolena(FmColName:="Oid")>
 	<ObneDor.Fw.Data.GroupField("Predajné Ceny|Cena 3")>
 	<DXDisplayName(GetType(tKarta), "EcoSunDataRes", "DruhCeny3", "Druh ceny N 3")>
 	<ShowInGrid(InGrid.Vsetky)>
@@ -446,7 +446,7 @@ Partial Public Class tKarta
 		End Get
 	End Property
 
-	<ObneDor.Fw.Data.HromadnaZmenaPovolena(ValuePole:="Oid")>
+	<ObneDor.Fw.Data.HromadnaZmenaPovolena(FmColName:="Oid")>
 	<ObneDor.Fw.Data.GroupField("Predajné Ceny|Cena 4")>
 	<DXDisplayName(GetType(tKarta), "EcoSunDataRes", "DruhCeny4", "Druh ceny N 4")>
 	<ShowInGrid(InGrid.Vsetky)>
