@@ -1,4 +1,3 @@
-Imports System.ComponentModel.DataAnnotations
 Imports System.Text.Json.Serialization
 Imports ObneDor.EcoSun.Dbf.Import
 Imports System.ComponentModel

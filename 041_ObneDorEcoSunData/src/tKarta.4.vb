@@ -1,5 +1,4 @@
 Imports ObneDor.Fw.Data
-Imports System.ComponentModel.DataAnnotations
 Imports System.ComponentModel
 Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering

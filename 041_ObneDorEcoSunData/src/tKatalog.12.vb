@@ -4,7 +4,6 @@ Imports ObneDor.Fw.Data
 Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
 Imports System.ComponentModel
-Imports System.ComponentModel.DataAnnotations
 Imports ObneDor.Fw.Base
 Imports System.Drawing.Imaging
 Imports System.Drawing

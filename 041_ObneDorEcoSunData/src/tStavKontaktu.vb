@@ -1,4 +1,3 @@
-Imports System.ComponentModel
 Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Data

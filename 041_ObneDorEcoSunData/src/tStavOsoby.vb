@@ -1,7 +1,6 @@
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
-Imports System.ComponentModel
 
 ''' <summary>
 ''' Read-only code book of person statuses, ordered by iPoradieRiadku. The status text is

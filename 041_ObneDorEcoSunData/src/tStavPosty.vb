@@ -1,7 +1,6 @@
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
-Imports System.ComponentModel
 
 <Aplikacia(eAplikaciaTyp.EcoSun), TypTabulky(TypTabulkyAttribute.Ciselnik.ReadOnlyCodeBook),
 NazovTabulky("Stav pošty", "Stavy pošty")> _

@@ -2,7 +2,6 @@ Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
-Imports System.ComponentModel
 
 ''' <summary>
 ''' Case status code book. Besides order and text, each row carries a completion percentage, a

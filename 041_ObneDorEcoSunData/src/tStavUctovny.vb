@@ -1,7 +1,6 @@
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
-Imports System.ComponentModel
 
 ''' <summary>
 ''' Bookkeeping status code book, ordered by iPoradieRiadku and shown by Nazov, which is limited

@@ -2,7 +2,6 @@ Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Base
-Imports System.ComponentModel
 
 ''' <summary>
 ''' Task status code book. Each row has a sort order, a numeric code shown as "Kód", a status
