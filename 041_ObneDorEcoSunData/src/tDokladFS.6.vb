@@ -322,8 +322,8 @@ Partial Public MustInherit Class tDokladFS
             Next
 
             ' Higher VAT rates print first. Rows with equal rates are ordered by supply code.
-            _DphPolozkyPreTlac.Sorting.Add(New SortProperty($"{NameOf(tDphPreTlac.DphSadzba)}.{NameOf(tDphPreTlac.DphSadzba.Percento)}", DevExpress.Xpo.DB.SortingDirection.Descending))
-            _DphPolozkyPreTlac.Sorting.Add(New SortProperty($"{NameOf(tDphPreTlac.DphPlnenie)}.{NameOf(tDphPreTlac.DphPlnenie.Kod)}", DevExpress.Xpo.DB.SortingDirection.Ascending))
+            _DphPolozkyPreTlac.Sorting.Add(New SortProperty($"{NameOf(tDphPreTlac.DphSadzba)}.{NameOf(tDphSadzba.Percento)}", DevExpress.Xpo.DB.SortingDirection.Descending))
+            _DphPolozkyPreTlac.Sorting.Add(New SortProperty($"{NameOf(tDphPreTlac.DphPlnenie)}.{NameOf(tDphPlnenie.Kod)}", DevExpress.Xpo.DB.SortingDirection.Ascending))
 
             Return _DphPolozkyPreTlac
         End Get

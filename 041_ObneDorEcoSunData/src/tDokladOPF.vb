@@ -1509,11 +1509,11 @@ Partial Public Class tDokladOPF
             If DoKombinovaneho Then
                 Polozky.Filter() = Nothing
             Else
-                obalyZaklad = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.SpoluBezDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tPolOPF.Katalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
-                obalyCelkom = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.SpoluDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tPolOPF.Katalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
+                obalyZaklad = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.SpoluBezDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tKatalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
+                obalyCelkom = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.SpoluDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tKatalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
 
-                obalyCmzaklad = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.CmSpoluBezDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tPolOPF.Katalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
-                obalyCmcelkom = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.CmSpoluDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tPolOPF.Katalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
+                obalyCmzaklad = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.CmSpoluBezDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tKatalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
+                obalyCmcelkom = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.CmSpoluDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tKatalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
             End If
 
             If _SumarPreTlac Is Nothing Then
