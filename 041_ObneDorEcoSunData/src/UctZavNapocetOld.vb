@@ -174,7 +174,7 @@ Public Class UctZavNapocetOld
             For Each Detail As tUctZavDetail In Riadok.Detaily
                 ' Details with an account are read from the ledger here. Details without one
                 ' are range totals, filled in by the summary passes.
-                If IsEmpty(Detail.Definicia.Ucet) Then
+                If ExtensionsString.IsEmpty(Detail.Definicia.Ucet) Then
                 Else
                     NaplnRiadokAktRok(Riadok, Detail)
                     If ExistujeMinulyRok = True Then
@@ -223,7 +223,7 @@ Public Class UctZavNapocetOld
                 ' Details with an account were filled from the ledger. Only details without an
                 ' account are totals, taken over the rows OdCislaRiadku to DoCislaRiadku
                 ' inclusive of the same statement.
-                If Not IsEmpty(Detail.Definicia.Ucet) Then
+                If Not ExtensionsString.IsEmpty(Detail.Definicia.Ucet) Then
                 Else
                     Dim PocetRiadkov As IEnumerable(Of tUctZavRiadok) = Riadky.Where(Function(x As tUctZavRiadok) x.Definicia.CisloRiadku >= Detail.Definicia.OdCislaRiadku And x.Definicia.CisloRiadku <= Detail.Definicia.DoCislaRiadku And x.Definicia.Vykaz = RIADOK.Definicia.Vykaz)
                     If RIADOK.Definicia.Vykaz = eUctZavVykaz.Súvaha Then
@@ -280,7 +280,7 @@ Public Class UctZavNapocetOld
                 RIADOK.MinRokZaok = 0
             End If
             For Each Detail As tUctZavDetail In RIADOK.Detaily
-                If Not IsEmpty(Detail.Definicia.Ucet) Then
+                If Not ExtensionsString.IsEmpty(Detail.Definicia.Ucet) Then
                 Else
                     Dim PocetRiadkov As IEnumerable(Of tUctZavRiadok) = Riadky.Where(Function(x As tUctZavRiadok) x.Definicia.CisloRiadku >= Detail.Definicia.OdCislaRiadku And x.Definicia.CisloRiadku <= Detail.Definicia.DoCislaRiadku And x.Definicia.Vykaz = RIADOK.Definicia.Vykaz)
 
@@ -325,7 +325,7 @@ Public Class UctZavNapocetOld
                 RIADOK.MinRokZaok = 0
             End If
             For Each Detail As tUctZavDetail In RIADOK.Detaily
-                If Not IsEmpty(Detail.Definicia.Ucet) Then
+                If Not ExtensionsString.IsEmpty(Detail.Definicia.Ucet) Then
                 Else
                     Dim PocetRiadkov As IEnumerable(Of tUctZavRiadok) = Riadky.Where(Function(x As tUctZavRiadok) x.Definicia.CisloRiadku >= Detail.Definicia.OdCislaRiadku And x.Definicia.CisloRiadku <= Detail.Definicia.DoCislaRiadku And x.Definicia.Vykaz = RIADOK.Definicia.Vykaz)
                     Detail.MinRok = PocetRiadkov.Sum(Function(x) x.MinRok)
@@ -366,7 +366,7 @@ Public Class UctZavNapocetOld
 
             End If
             For Each Detail As tUctZavDetail In RIADOK.Detaily
-                If Not IsEmpty(Detail.Definicia.Ucet) Then
+                If Not ExtensionsString.IsEmpty(Detail.Definicia.Ucet) Then
                 Else
                     Dim PocetRiadkov As IEnumerable(Of tUctZavRiadok) = Riadky.Where(Function(x As tUctZavRiadok) x.Definicia.CisloRiadku >= Detail.Definicia.OdCislaRiadku And x.Definicia.CisloRiadku <= Detail.Definicia.DoCislaRiadku And x.Definicia.Vykaz = RIADOK.Definicia.Vykaz)
                     If RIADOK.Definicia.Vykaz = eUctZavVykaz.Súvaha Then
@@ -707,7 +707,7 @@ Public Class UctZavNapocetOld
             query = query.Where(Function(hk) hk.HS.Oid = HS.Oid)
         End If
 
-        If Not IsEmpty(Vykaz.ZoznamHS) Then query = DoplnHsWhere(query)
+        If Not ExtensionsString.IsEmpty(Vykaz.ZoznamHS) Then query = DoplnHsWhere(query)
         ' Ledger balances are stored per period column; for example, ObdobieDo 3 reads
         ' OkStav03.
         Dim obdobieString As String = "OkStav" & Vykaz.ObdobieDo.ToString("D2")
