@@ -15,7 +15,7 @@ Imports FiscalEcoSun
 ''' Cena ktorá sa bude vydávať pri predaji , alebo sa zobrazí napr. pri otvorenom stole
 ''' </summary>
 ''' <remarks></remarks>
-Public Enum eAkaCenaTypShopPocitac
+Public Enum eAkaCenaTyp
     ''' <summary>
     ''' These values are stored as integers in VydavatZaCenu, so do not renumber or reorder
     ''' them. A new record holds 0, PredajnaCena, until it is set.
