@@ -70,4 +70,24 @@ Public MustInherit Class tKartaStavBase
     ''' Nothing.
     ''' </summary>
     Protected MustOverride Function GetPolSum(Optional in_datum As Date = Nothing) As IQueryable(Of PolSum)
+    ''' <summary>
+    ''' Written from the callers (GetPolSum of the card states): the document lines summed per movement type,
+    ''' month and the DL/FA/PIOP flags, as AktualizujStav reads them (values without VAT = quantity x unit price,
+    ''' as the posting in tDokladFS does). Only lines of documents dated up to in_datum when a date is given.
+    ''' </summary>
+    Protected Shared Function SumyPoloziek(polozky As IQueryable(Of tPolFS), in_datum As Date) As IQueryable(Of PolSum)
+        If in_datum <> Date.MinValue Then
+            Dim doDatum As Date = in_datum.Date.AddDays(1)
+            polozky = polozky.Where(Function(p) p.DokladFS.Datum < doDatum)
+        End If
+        Return From pol In polozky
+               Group By Tpoh = pol.DokladFS.Tpoh, Obdobie = pol.DokladFS.ObdobieMesiac, DL = pol.DokladFS.DL, FA = pol.DokladFS.FA,
+                        PIOP = pol.DokladFS.Typ.TypPohybu.PIOP, Nezavisla = pol.SkladKarta.Sklad.NezavislePriemerneCeny
+               Into SumPrijem = Sum(pol.Prijem_mj), SumVydaj = Sum(pol.Vydaj_mj),
+                    SumPrijemBezDPH = Sum(pol.Prijem_mj * pol.Cena_mj), SumVydajBezDPH = Sum(pol.Vydaj_mj * pol.Cena_mj),
+                    SumON = Sum(pol.ON1 + pol.ON2)
+               Select New PolSum With {.Tpoh = Tpoh, .ObdobieMesiac = Obdobie, .DL = DL, .FA = FA, .PIOP = PIOP, .NezavislaPriemCena = Nezavisla,
+                                       .SumPrijem = SumPrijem, .SumVydaj = SumVydaj, .SumPrijemBezDPH = SumPrijemBezDPH,
+                                       .SumVydajBezDPH = SumVydajBezDPH, .SumON = SumON}
+    End Function
 End Class

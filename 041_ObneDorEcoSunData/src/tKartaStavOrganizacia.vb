@@ -266,4 +266,27 @@ Partial Public Class tKartaStavOrganizacia
         prep.PrepocetStavovOrganizacii(True, True, overrideNastaveniePoPrevadzkach)
     End Sub
 
+
+    ''' <summary>
+    ''' Written from the caller (tKartaStavBase.PrepocetKomplet): lines of this card on documents of this organisation (the partner first where tPolFS.DajOrganizaciuPreStav takes it), and of this branch when states are kept per branch.
+    ''' </summary>
+    Protected Overrides Function GetPolSum(Optional in_datum As Date = Nothing) As IQueryable(Of PolSum)
+        Dim kartaOid As Guid = Karta.Oid
+        Dim orgOid As Guid = Organizacia.Oid
+        Dim polozky As IQueryable(Of tPolFS) = New XPQuery(Of tPolFS)(Uow).Where(Function(p) p.SkladKarta.Oid = kartaOid)
+        If oAplikaciaData.SpolocneAppData.Syreza Then
+            polozky = polozky.Where(Function(p) (p.DokladFS.Partner IsNot Nothing And p.DokladFS.Partner.Oid = orgOid) Or (p.DokladFS.Partner Is Nothing And p.DokladFS.Organizacia.Oid = orgOid))
+        Else
+            polozky = polozky.Where(Function(p) p.DokladFS.Organizacia.Oid = orgOid)
+        End If
+        If PoPrevadzkach Then
+            If Prevadzka Is Nothing Then
+                polozky = polozky.Where(Function(p) p.DokladFS.AdresaDorucenia.Prevadzka Is Nothing)
+            Else
+                Dim prevadzkaOid As Guid = Prevadzka.Oid
+                polozky = polozky.Where(Function(p) p.DokladFS.AdresaDorucenia.Prevadzka.Oid = prevadzkaOid)
+            End If
+        End If
+        Return SumyPoloziek(polozky, in_datum)
+    End Function
 End Class

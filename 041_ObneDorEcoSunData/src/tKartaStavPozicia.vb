@@ -112,4 +112,23 @@ Partial Public Class tKartaStavPozicia
 
     End Function
 
+
+    ''' <summary>
+    ''' Written from the caller (tKartaStavBase.PrepocetKomplet): position lines of this card and stock position, quantities only (tDokladFS posts no value to position states).
+    ''' </summary>
+    Protected Overrides Function GetPolSum(Optional in_datum As Date = Nothing) As IQueryable(Of PolSum)
+        Dim kartaOid As Guid = Karta.Oid
+        Dim poziciaOid As Guid = SkladovaPozicia.Oid
+        Dim polozky As IQueryable(Of tPolFsSkladovaPozicia) = New XPQuery(Of tPolFsSkladovaPozicia)(Uow).Where(Function(p) p.PolFS.SkladKarta.Oid = kartaOid And p.SkladovaPozicia.Oid = poziciaOid)
+        If in_datum <> Date.MinValue Then
+            Dim doDatum As Date = in_datum.Date.AddDays(1)
+            polozky = polozky.Where(Function(p) p.PolFS.DokladFS.Datum < doDatum)
+        End If
+        Return From pol In polozky
+               Group By Tpoh = pol.PolFS.DokladFS.Tpoh, Obdobie = pol.PolFS.DokladFS.ObdobieMesiac, DL = pol.PolFS.DokladFS.DL,
+                        Nezavisla = pol.PolFS.SkladKarta.Sklad.NezavislePriemerneCeny
+               Into SumPrijem = Sum(pol.Prijem_mj), SumVydaj = Sum(pol.Vydaj_mj)
+               Select New PolSum With {.Tpoh = Tpoh, .ObdobieMesiac = Obdobie, .DL = DL, .NezavislaPriemCena = Nezavisla,
+                                       .SumPrijem = SumPrijem, .SumVydaj = SumVydaj}
+    End Function
 End Class

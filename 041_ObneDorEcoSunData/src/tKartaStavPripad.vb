@@ -665,4 +665,14 @@ Partial Public Class tKartaStavPripad
 #End Region
 
 
+
+    ''' <summary>
+    ''' Written from the caller (tKartaStavBase.PrepocetKomplet): lines of this card and case; only PI and VI post to case states.
+    ''' </summary>
+    Protected Overrides Function GetPolSum(Optional in_datum As Date = Nothing) As IQueryable(Of PolSum)
+        Dim kartaOid As Guid = Karta.Oid
+        Dim pripadOid As Guid = Pripad.Oid
+        Return SumyPoloziek(New XPQuery(Of tPolFS)(Uow).Where(Function(p) p.SkladKarta.Oid = kartaOid And p.Zakazka.Oid = pripadOid And
+                                                                (p.DokladFS.Tpoh = eTpoh.PI Or p.DokladFS.Tpoh = eTpoh.VI)), in_datum)
+    End Function
 End Class

@@ -240,4 +240,23 @@ Partial Public Class tKartaStavSarza
         End If
         Return lKartaSarzaStav
     End Function
+
+    ''' <summary>
+    ''' Written from the caller (tKartaStavBase.PrepocetKomplet): batch lines of this card and batch, quantities only (tDokladFS posts no value to batch states).
+    ''' </summary>
+    Protected Overrides Function GetPolSum(Optional in_datum As Date = Nothing) As IQueryable(Of PolSum)
+        Dim kartaOid As Guid = Karta.Oid
+        Dim sarza As String = Me.Sarza
+        Dim polozky As IQueryable(Of tPolFsSarza) = New XPQuery(Of tPolFsSarza)(Uow).Where(Function(p) p.PolFS.SkladKarta.Oid = kartaOid And p.Sarza = sarza)
+        If in_datum <> Date.MinValue Then
+            Dim doDatum As Date = in_datum.Date.AddDays(1)
+            polozky = polozky.Where(Function(p) p.PolFS.DokladFS.Datum < doDatum)
+        End If
+        Return From pol In polozky
+               Group By Tpoh = pol.PolFS.DokladFS.Tpoh, Obdobie = pol.PolFS.DokladFS.ObdobieMesiac, DL = pol.PolFS.DokladFS.DL,
+                        Nezavisla = pol.PolFS.SkladKarta.Sklad.NezavislePriemerneCeny
+               Into SumPrijem = Sum(pol.Prijem_mj), SumVydaj = Sum(pol.Vydaj_mj)
+               Select New PolSum With {.Tpoh = Tpoh, .ObdobieMesiac = Obdobie, .DL = DL, .NezavislaPriemCena = Nezavisla,
+                                       .SumPrijem = SumPrijem, .SumVydaj = SumVydaj}
+    End Function
 End Class

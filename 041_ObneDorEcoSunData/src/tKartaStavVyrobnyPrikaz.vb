@@ -133,4 +133,13 @@ Partial Public Class tKartaStavVyrobnyPrikaz
 
     End Function
 
+
+    ''' <summary>
+    ''' Written from the caller (tKartaStavBase.PrepocetKomplet): lines of this card on documents of this production order.
+    ''' </summary>
+    Protected Overrides Function GetPolSum(Optional in_datum As Date = Nothing) As IQueryable(Of PolSum)
+        Dim kartaOid As Guid = Karta.Oid
+        Dim prikazOid As Guid = VyrobnyPrikaz.Oid
+        Return SumyPoloziek(New XPQuery(Of tPolFS)(Uow).Where(Function(p) p.SkladKarta.Oid = kartaOid And p.DokladFS.VyrobnyPrikaz.Oid = prikazOid), in_datum)
+    End Function
 End Class
