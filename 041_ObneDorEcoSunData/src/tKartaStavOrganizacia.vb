@@ -273,7 +273,7 @@ Partial Public Class tKartaStavOrganizacia
     Protected Overrides Function GetPolSum(Optional in_datum As Date = Nothing) As IQueryable(Of PolSum)
         Dim kartaOid As Guid = Karta.Oid
         Dim orgOid As Guid = Organizacia.Oid
-        Dim polozky As IQueryable(Of tPolFS) = New XPQuery(Of tPolFS)(Uow).Where(Function(p) p.SkladKarta.Oid = kartaOid)
+        Dim polozky As IQueryable(Of tPolFS) = New XPQuery(Of tPolFS)(Uow).AsQueryable().Where(Function(p) p.SkladKarta.Oid = kartaOid)
         If oAplikaciaData.SpolocneAppData.Syreza Then
             polozky = polozky.Where(Function(p) (p.DokladFS.Partner IsNot Nothing And p.DokladFS.Partner.Oid = orgOid) Or (p.DokladFS.Partner Is Nothing And p.DokladFS.Organizacia.Oid = orgOid))
         Else

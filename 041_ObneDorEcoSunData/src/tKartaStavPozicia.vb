@@ -119,7 +119,7 @@ Partial Public Class tKartaStavPozicia
     Protected Overrides Function GetPolSum(Optional in_datum As Date = Nothing) As IQueryable(Of PolSum)
         Dim kartaOid As Guid = Karta.Oid
         Dim poziciaOid As Guid = SkladovaPozicia.Oid
-        Dim polozky As IQueryable(Of tPolFsSkladovaPozicia) = New XPQuery(Of tPolFsSkladovaPozicia)(Uow).Where(Function(p) p.PolFS.SkladKarta.Oid = kartaOid And p.SkladovaPozicia.Oid = poziciaOid)
+        Dim polozky As IQueryable(Of tPolFsSkladovaPozicia) = New XPQuery(Of tPolFsSkladovaPozicia)(Uow).AsQueryable().Where(Function(p) p.PolFS.SkladKarta.Oid = kartaOid And p.SkladovaPozicia.Oid = poziciaOid)
         If in_datum <> Date.MinValue Then
             Dim doDatum As Date = in_datum.Date.AddDays(1)
             polozky = polozky.Where(Function(p) p.PolFS.DokladFS.Datum < doDatum)

@@ -672,7 +672,7 @@ Partial Public Class tKartaStavPripad
     Protected Overrides Function GetPolSum(Optional in_datum As Date = Nothing) As IQueryable(Of PolSum)
         Dim kartaOid As Guid = Karta.Oid
         Dim pripadOid As Guid = Pripad.Oid
-        Return SumyPoloziek(New XPQuery(Of tPolFS)(Uow).Where(Function(p) p.SkladKarta.Oid = kartaOid And p.Zakazka.Oid = pripadOid And
+        Return SumyPoloziek(New XPQuery(Of tPolFS)(Uow).AsQueryable().Where(Function(p) p.SkladKarta.Oid = kartaOid And p.Zakazka.Oid = pripadOid And
                                                                 (p.DokladFS.Tpoh = eTpoh.PI Or p.DokladFS.Tpoh = eTpoh.VI)), in_datum)
     End Function
 End Class

@@ -247,7 +247,7 @@ Partial Public Class tKartaStavSarza
     Protected Overrides Function GetPolSum(Optional in_datum As Date = Nothing) As IQueryable(Of PolSum)
         Dim kartaOid As Guid = Karta.Oid
         Dim sarza As String = Me.Sarza
-        Dim polozky As IQueryable(Of tPolFsSarza) = New XPQuery(Of tPolFsSarza)(Uow).Where(Function(p) p.PolFS.SkladKarta.Oid = kartaOid And p.Sarza = sarza)
+        Dim polozky As IQueryable(Of tPolFsSarza) = New XPQuery(Of tPolFsSarza)(Uow).AsQueryable().Where(Function(p) p.PolFS.SkladKarta.Oid = kartaOid And p.Sarza = sarza)
         If in_datum <> Date.MinValue Then
             Dim doDatum As Date = in_datum.Date.AddDays(1)
             polozky = polozky.Where(Function(p) p.PolFS.DokladFS.Datum < doDatum)
