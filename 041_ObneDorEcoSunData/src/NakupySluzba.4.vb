@@ -46,7 +46,7 @@ Partial Public NotInheritable Class NakupySluzba
         ' line is not a transfer receipt, the receipt and issue totals both match, and no
         ' movement's ZdrojDatumRok equals the date. Any other change deletes and rebuilds them.
         Dim zosumarizovanie As Boolean = puvodni.Count > 0 AndAlso vyber Is Nothing AndAlso (fs Is Nothing OrElse fs.ProtiOid = Guid.Empty OrElse participujePrijem <= 0D) AndAlso
-            puvodni.Sum(Of Decimal)(Function(x) x.Prijem_mj) = participujePrijem AndAlso puvodni.Sum(Of Decimal)(Function(x) x.Vydaj_mj) = participujeVydaj AndAlso puvodni.All(Function(x) datum.Date <> x.ZdrojDatumRok)
+            puvodni.Sum(Function(x) x.Prijem_mj) = participujePrijem AndAlso puvodni.Sum(Function(x) x.Vydaj_mj) = participujeVydaj AndAlso puvodni.All(Function(x) datum.Date <> x.ZdrojDatumRok)
         If zosumarizovanie Then
             AktualizujMnozstvaDokladu(pol, puvodni)
             If participujePrijem > 0D Then AktualizujCenuPrijmu(pol, puvodni)
@@ -78,7 +78,7 @@ Partial Public NotInheritable Class NakupySluzba
             PridajPrijem(pol, participujePrijem, stav, datum, orgOid)
         ElseIf participujeVydaj > 0D Then
             If vyber Is Nothing Then
-                If puvodni.Sum(Of Decimal)(Function(p) p.Vydaj_mj) <> participujeVydaj Then
+                If puvodni.Sum(Function(p) p.Vydaj_mj) <> participujeVydaj Then
                     priznanyVyber = PrisposobRozpisNakupov(pol, priznanyVyber, participujeVydaj, datum)
                 End If
                 vyber = New List(Of NakupnyVyber)

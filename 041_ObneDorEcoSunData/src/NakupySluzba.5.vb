@@ -130,7 +130,7 @@ Partial Public NotInheritable Class NakupySluzba
 
     Private Shared Sub PrepocitajMnozstvaDokladu(n As tKartaStavNakup, Optional odoberany As tPolFsNakup = Nothing)
         Dim nakupOid As Guid = n.Oid
-        Dim riadky As IEnumerable(Of tPolFsNakup) = Riadky(Of tPolFsNakup)(n.Uow,
+        Dim riadky As IEnumerable(Of tPolFsNakup) = NakupySluzba.Riadky(Of tPolFsNakup)(n.Uow,
                 New XPQuery(Of tPolFsNakup)(n.Uow).
                 Where(Function(p) p.Nakup.Oid = nakupOid AndAlso p.StavPohybu = eStavPohybuNakupu.PrirastokNaNakup)
             ).Where(AddressOf n.Uow.ImportovacieRiadky.ZahrniPohyb)

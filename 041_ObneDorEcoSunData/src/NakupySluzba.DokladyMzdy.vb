@@ -15,7 +15,7 @@ Partial Public NotInheritable Class NakupySluzba
     Dim poriadokPrenosu As List(Of Tuple(Of tKarta, tKarta)) = Nothing
     Dim rezervacie = PripravRocnyPrenos(zdroj, ciel, rokCiel, poriadokPrenosu, False)
     ' Distinct lets a source object shared by a lot and its reservations be checked only once.
-    Dim zdrojoveObjekty = poriadokPrenosu.Select(Function(p) p.Item1).
+    Dim zdrojoveObjekty = poriadokPrenosu.Select(Function(p) CType(p.Item1, XpoEcoSun)).
       Concat(rezervacie.Where(Function(p) Not p.Zdroj Is Nothing).Select(Function(p) p.Zdroj)).
       Concat(rezervacie.SelectMany(Function(p) p.Rezervacie).Where(Function(p) Not p.Zdroj Is Nothing).Select(Function(p) p.Zdroj)).
       Distinct.ToList
@@ -78,7 +78,7 @@ Partial Public NotInheritable Class NakupySluzba
         Next
 
         ' Recomputed from every reservation of the target lot, not only the ones carried over.
-        nakupCiel.Rezervovane_mj = Rezervacie(nakupCiel).Sum(Function(r) r.Zostatok_mj)
+        nakupCiel.Rezervovane_mj = NakupySluzba.Rezervacie(nakupCiel).Sum(Function(r) r.Zostatok_mj)
       Next
 
       For Each prevodZasoby In poriadokPrenosu
@@ -95,7 +95,7 @@ Partial Public NotInheritable Class NakupySluzba
           ciePolFs.Katalog.AktualizujStav()
         End If
         ciePolFs.NakupyInicializovane = True
-        Dim karta = ciePolFs.Karta.Oid
+        Dim karta = ciePolFs.Oid
         ' With no StavPohybu = 2 movement for the card, purchases start at the target year start
         ' and have no opening purchase.
         If Not (From p In New XPQuery(Of tPolFsNakup)(ciel) Where p.Karta.Oid = karta AndAlso p.StavPohybu = 2).Any Then

@@ -112,4 +112,66 @@ Partial Public NotInheritable Class NakupySluzba
 		Throw New ExceptionValidaciaCommit("Rezerváciu nákupu možno vymazať iba cez službu nákupov.")
 	End Sub
 
+	''' <summary>
+	''' The dated quantity changes of a lot: its opening state on the availability date, then every realized movement
+	''' (receipt +, issue -), pending ones included. Movements already counted in the opening state (Pociatocny) and planned
+	''' ones are left out; with bezVyrovnania also the balancing moves of an opening deficit.
+	''' </summary>
+	Private Shared Function CasovePohyby(nakup As tKartaStavNakup, bezVyrovnania As Boolean) As List(Of CasovyPohybNakupu)
+		Dim uow As UnitOfWorkEcoSun = nakup.Uow
+		Dim nakupOid As Guid = nakup.Oid
+		Dim vysledok As New List(Of CasovyPohybNakupu)
+		vysledok.Add(New CasovyPohybNakupu() With {.Datum = nakup.DatumDostupnosti.Date, .Mnozstvo = nakup.PociatocnyStav_mj})
+		For Each p In Riadky(uow, New XPQuery(Of tPolFsNakup)(uow).Where(Function(x) x.Nakup.Oid = nakupOid)).Where(Function(x) x.Nakup Is nakup)
+			If p.StavPohybu <> eStavPohybuNakupu.Realizovany Then Continue For
+			If bezVyrovnania AndAlso p.Sposob = eSposobPohybuNakupu.VyrovnaniePociatocneho Then Continue For
+			vysledok.Add(New CasovyPohybNakupu() With {.Datum = p.Datum.Date, .Mnozstvo = p.Prijem_mj - p.Vydaj_mj})
+		Next
+		Return vysledok
+	End Function
+
+	''' <summary> What a new reservation or issue may still take from the lot at the date: the physically available quantity less what is reserved. </summary>
+	Public Shared Function DostupneKDatumu(nakup As tKartaStavNakup, datum As Date) As Decimal
+		Return Math.Max(0D, FyzickyDostupneKDatumu(nakup, datum) - nakup.Rezervovane_mj)
+	End Function
+
+	''' <summary> The physically available quantity of all lots of the card at the date. </summary>
+	Private Shared Function FyzickyDostupneNaKarte(karta As tKarta, datum As Date) As Decimal
+		Return Nakupy(karta).Sum(Function(n) FyzickyDostupneKDatumu(n, datum))
+	End Function
+
+	''' <summary> The reservations of a lot, pending ones of this unit of work included. </summary>
+	Private Shared Function Rezervacie(nakup As tKartaStavNakup) As List(Of tRezervaciaNakupu)
+		Dim nakupOid As Guid = nakup.Oid
+		Return Riadky(nakup.Uow, New XPQuery(Of tRezervaciaNakupu)(nakup.Uow).Where(Function(x) x.Nakup.Oid = nakupOid)).Where(Function(x) x.Nakup Is nakup).ToList()
+	End Function
+
+	''' <summary> Whether any stock document (delivery note) has a line on the card. </summary>
+	Private Shared Function MaSkladovuHistoriu(karta As tKarta) As Boolean
+		Dim kartaOid As Guid = karta.Oid
+		Return New XPQuery(Of tPolFS)(karta.Uow).Any(Function(p) p.SkladKarta.Oid = kartaOid AndAlso p.DokladFS.DL)
+	End Function
+
+	''' <summary>
+	''' Introduces the card's current stock as one marked, unidentified opening lot (a negative stock as an uncovered
+	''' opening issue) and starts tracking purchases on the card from the date (ZavedPociatocny).
+	''' </summary>
+	Private Shared Sub ZavedSnapshot(karta As tKarta, datum As Date)
+		Dim uow As UnitOfWorkEcoSun = karta.Uow
+		If Not Zapnute(uow) Then Throw New ExceptionValidaciaCommit("Evidencia nákupov je vypnutá.")
+		If karta.NakupyInicializovane Then Throw New ExceptionValidaciaCommit("Nákupy karty sú už zavedené.")
+		Dotkni(karta)
+		Dim stav As Decimal = karta.Stav
+		If stav <> 0D Then
+			Dim nakup As New tKartaStavNakup(uow) With {
+				.Karta = karta, .NakupOid = Guid.NewGuid(), .DatumNakupu = datum.Date, .DatumDostupnosti = datum.Date, .ZdrojRok = Rok(uow),
+				.DruhPovodu = If(stav < 0D, eDruhPovoduNakupu.NepokrytyPociatocny, eDruhPovoduNakupu.Pociatocny),
+				.PociatocnyStav_mj = stav, .ZdrojPopis = "Počiatočný stav " & datum.ToShortDateString()}
+			Povol(nakup)
+			karta.NakupyPociatocnyNakupOid = nakup.Oid
+		End If
+		karta.NakupyInicializovane = True
+		karta.NakupyOd = datum.Date
+	End Sub
+
 End Class
