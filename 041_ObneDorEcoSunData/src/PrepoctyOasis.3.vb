@@ -321,7 +321,7 @@ Partial Public Class PrepoctyOasis
                     Else
                         polozka.Nazov = polozka.SkladKarta.Katalog.Nazov
                         If oAplikaciaData.SpolocneAppData.Xerox And zmluvaPolozka.Zariadenie IsNot Nothing Then
-                            polozka.Nazov += " " & zmluvaPolozka.Zariadenie.Nazov & If(zmluvaPolozka.Zariadenie.SerioveCislo.IsNullOrEmpty, "", " " + zmluvaPolozka.Zariadenie.SerioveCislo)
+                            polozka.Nazov += " " & zmluvaPolozka.Zariadenie.Nazov & If(String.IsNullOrEmpty(zmluvaPolozka.Zariadenie.SerioveCislo), "", " " + zmluvaPolozka.Zariadenie.SerioveCislo)
                         End If
                     End If
                     polozka.Katalog = polozka.SkladKarta.Katalog
@@ -374,7 +374,7 @@ Partial Public Class PrepoctyOasis
                             polozka.Nazov = pocitadlo.Typ.Nazov
                         End If
                     End If
-                    polozka.Nazov &= " " & pocitadlo.Zariadenie.Nazov & If(pocitadlo.Zariadenie.SerioveCislo.IsNullOrEmpty, "", " " + pocitadlo.Zariadenie.SerioveCislo)
+                    polozka.Nazov &= " " & pocitadlo.Zariadenie.Nazov & If(String.IsNullOrEmpty(pocitadlo.Zariadenie.SerioveCislo), "", " " + pocitadlo.Zariadenie.SerioveCislo)
                     polozka.Nazov &= $" ({pocitadlo.FakturovanyStav.ToString}-{pocitadlo.AktualnyStav.ToString})"
                     polozka.Katalog = polozka.SkladKarta.Katalog
                     polozka.MJ = polozka.Katalog.MJ

@@ -95,7 +95,7 @@ Partial Public Class PrepoctyOasis : Implements IDisposable
         ' This stock card must exist. Every line dereferences it to get the catalog item.
         Dim kartaSkladovaUP = uowPrepocet.FindObject(Of tKartaSkladova)(CriteriaOperator.Parse("Katalog.Cislo=? and Sklad.Cislo=?", "UP-SHOP", "80"))
 
-        For Each org In zoznamOrg
+        For Each orgPF In zoznamOrg
             ' The flag is reset so the next run does not stop at once. Invoices already
             ' committed stay saved.
             If PomocneFunkcie.ProgressCancelled Then
@@ -104,25 +104,25 @@ Partial Public Class PrepoctyOasis : Implements IDisposable
             End If
 
             i2 += 1
-            RaiseEvent Priebeh($"{i2}/{zoznamOrg.Count} Predfaktúra na {org.Organizacia.Nazov}", String.Empty, String.Empty, i2, True, False)
+            RaiseEvent Priebeh($"{i2}/{zoznamOrg.Count} Predfaktúra na {orgPF.Organizacia.Nazov}", String.Empty, String.Empty, i2, True, False)
 
             pfodpfv = New tDokladODPFV(uowPrepocet)
             pfodpfv.Typ = zradyDPFV
-            pfodpfv.Organizacia = org.Organizacia
+            pfodpfv.Organizacia = orgPF.Organizacia
 
             'naplnenie jednotlivych udajov o organizacii
-            pfodpfv.FakturacnaAdresa = org.Organizacia.FakturacnaAdresa
+            pfodpfv.FakturacnaAdresa = orgPF.Organizacia.FakturacnaAdresa
 
             ' When there is no postal address, delivery falls back to the billing address.
-            If org.Organizacia.PostovaAdresa Is Nothing Then
-                pfodpfv.AdresaDorucenia = org.Organizacia.FakturacnaAdresa
+            If orgPF.Organizacia.PostovaAdresa Is Nothing Then
+                pfodpfv.AdresaDorucenia = orgPF.Organizacia.FakturacnaAdresa
             Else
-                pfodpfv.AdresaDorucenia = org.Organizacia.PostovaAdresa
+                pfodpfv.AdresaDorucenia = orgPF.Organizacia.PostovaAdresa
             End If
 
             pfodpfv.VlastnyBU = pfodpfv.Typ.VlastnyBU
-            pfodpfv.BankovyUcet = org.Organizacia.HlavnyUcet
-            pfodpfv.ICDPH = org.Organizacia.ICDPH
+            pfodpfv.BankovyUcet = orgPF.Organizacia.HlavnyUcet
+            pfodpfv.ICDPH = orgPF.Organizacia.ICDPH
             pfodpfv.VlastneICDPH = vlastnaOrganizacia.ICDPH
 
             pfodpfv.PF = True
@@ -138,7 +138,7 @@ Partial Public Class PrepoctyOasis : Implements IDisposable
 
             ' This is a reference comparison. Both lists hold the organization objects from
             ' the same query.
-            For Each sw In zoznamSW.Where(Function(s) s.Organizacia Is org.Organizacia)
+            For Each sw In zoznamSW.Where(Function(s) s.Organizacia Is orgPF.Organizacia)
                 ' pridanie riadkov
                 polpfodpfv = New tPolOPF(uowPrepocet)
                 polpfodpfv.DokladOPF = pfodpfv

@@ -586,7 +586,7 @@ Public Class tBankovyDoklad
     ''' item with neither a note nor a partner IBAN gets no template.
     ''' </summary>
     Private Function GetPredkontHB(ByVal pol As tBankovyDokladPol) As tPredkontaciaHB
-        If pol.Poznamka.IsNullOrEmpty AndAlso String.IsNullOrWhiteSpace(pol.IBANPartnera) Then
+        If String.IsNullOrEmpty(pol.Poznamka) AndAlso String.IsNullOrWhiteSpace(pol.IBANPartnera) Then
             Return Nothing
         End If
         Dim Predk As tPredkontaciaHB
@@ -635,8 +635,8 @@ Public Class tBankovyDoklad
                             Return (Not String.IsNullOrWhiteSpace(pol.IBANPartnera)) AndAlso
                                        (String.Equals(x.ProtiIBAN.Replace(" ", String.Empty).Trim(), pol.IBANPartnera.Replace(" ", String.Empty).Trim(), StringComparison.OrdinalIgnoreCase))
                         Else
-                            If x.TextNaVypise.IsNullOrEmpty Then Return False
-                            If pol.Poznamka.IsNullOrEmpty Then Return False
+                            If String.IsNullOrEmpty(x.TextNaVypise) Then Return False
+                            If String.IsNullOrEmpty(pol.Poznamka) Then Return False
                             ' When the template has a VS, it must equal the item's VS exactly.
                             ' An empty template VS matches any item.
                             If x.VS.IsNotEmpty Then

@@ -241,9 +241,9 @@ Partial Public MustInherit Class tDokladFS
                     ' the string is not numeric.
                     If (CType(Uow.AplikaciaData, AplikaciaBase).ROTDict.HlavneRoky.TryGetValue(RokPovoduDobropisu, tmpRokt) _
                             AndAlso Not tmpRokt.JeKalendarny) Then
-                        uowRocnik = VytvorUOWPodlaRoka(oAplikaciaData, RokPovoduDobropisu, eAplikaciaTyp.Ecosun, "1")
+                        uowRocnik = DatoveFunkcieEcosun.VytvorUOWPodlaRoka(oAplikaciaData, RokPovoduDobropisu, eAplikaciaTyp.Ecosun, "1")
                     Else
-                        uowRocnik = VytvorUOWPodlaRoka(oAplikaciaData, CInt(RokPovoduDobropisu), eAplikaciaTyp.Ecosun, "1")
+                        uowRocnik = DatoveFunkcieEcosun.VytvorUOWPodlaRoka(oAplikaciaData, CInt(RokPovoduDobropisu), eAplikaciaTyp.Ecosun, "1")
                     End If
                     ret = CType(uowRocnik.FindObject(Me.GetType(), CriteriaOperator.Parse($"{NameOf(CisloFa)} = ? ", CisloPovodnejFANum)), tDokladFS)
 
@@ -258,9 +258,9 @@ Partial Public MustInherit Class tDokladFS
                         Dim tmpRokt As AppRok = Nothing
                         If (CType(Uow.AplikaciaData, AplikaciaBase).ROTDict.HlavneRoky.TryGetValue(RokPovoduDobropisu, tmpRokt) _
                                 AndAlso Not tmpRokt.JeKalendarny) Then
-                            uowRocnik = VytvorUOWPodlaRoka(oAplikaciaData, RokPovoduDobropisu, eAplikaciaTyp.Ecosun, "1")
+                            uowRocnik = DatoveFunkcieEcosun.VytvorUOWPodlaRoka(oAplikaciaData, RokPovoduDobropisu, eAplikaciaTyp.Ecosun, "1")
                         Else
-                            uowRocnik = VytvorUOWPodlaRoka(oAplikaciaData, CInt(RokPovoduDobropisu), eAplikaciaTyp.Ecosun, "1")
+                            uowRocnik = DatoveFunkcieEcosun.VytvorUOWPodlaRoka(oAplikaciaData, CInt(RokPovoduDobropisu), eAplikaciaTyp.Ecosun, "1")
                         End If
                         ret = CType(uowRocnik.FindObject(Me.GetType(), CriteriaOperator.Parse($"{NameOf(CisloKV)} = ? ", CisloPovodnejFANum)), tDokladFS)
                     Else

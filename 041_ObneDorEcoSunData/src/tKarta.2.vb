@@ -21,7 +21,7 @@ Partial Public Class tKarta
          Dim evo = Uow.AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.Sklad?.Cislo
          ' With no warehouse number there is nothing to match, so the result is 0 and no query
          ' runs.
-         If evo.IsNullOrEmpty Then
+         If String.IsNullOrEmpty(evo) Then
             Return 0
          Else
             ' Sums Stav over every card of the same catalog item in the user's warehouse, not only
@@ -48,7 +48,7 @@ Partial Public Class tKarta
                     Select x.Cislo).ToList
          ' With no central warehouse flagged the result is 0, and the second query with an empty
          ' Contains list is never run.
-         If evq.IsNullOrEmpty Then
+         If String.IsNullOrEmpty(evq) Then
             Return 0
          Else
             ' Cards of the same catalog item in every central warehouse count, including this card
