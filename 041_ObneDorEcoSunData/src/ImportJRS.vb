@@ -109,7 +109,7 @@ Partial Public Class ImportJRS
                 ' Only averages flagged Importovane are deleted, so averages entered by hand
                 ' survive a re-import. A later row with the same relation, quarter and year
                 ' finds such an average and overwrites its Priemer.
-                Dim xpcPriemery = New XPCollectionSun(uowEcosun, GetType(tPamPriemeryNaNahradu), CriteriaOperator.Parse($"{NameOf(tNahrada.Importovane)}=?", True))
+                Dim xpcPriemery = New XPCollectionSun(uowEcosun, GetType(tPamPriemeryNaNahradu), CriteriaOperator.Parse($"{NameOf(tPamPriemeryNaNahradu.Importovane)}=?", True))
                 If xpcPriemery IsNot Nothing Then
                     For Each zam As tPamPriemeryNaNahradu In xpcPriemery
                         ZoznamPriemerovNaNahradu.Add(zam)
@@ -137,12 +137,12 @@ Partial Public Class ImportJRS
                         If priemer = 0 Then Continue For
                         ' zmluva is matched against the relation's Cislo. Rows with no
                         ' matching relation are skipped.
-                        Dim PracPomer = uowEcosun.FindObject(Of tPamPracovnyPomer)(CriteriaOperator.Parse($"{NameOf(tKmen.Cislo)}=?", OSC))
+                        Dim PracPomer = uowEcosun.FindObject(Of tPamPracovnyPomer)(CriteriaOperator.Parse($"{NameOf(tPamPracovnyPomer.Cislo)}=?", OSC))
                         If PracPomer Is Nothing Then Continue For
                         Dim Zamestnanec = riadok("meno").ToString.Trim
                         NumRec += 1
                         RaiseEvent Informuj($"{Zamestnanec}", String.Empty, String.Empty, -3, NumRec)
-                        Dim Nahrada = uowEcosun.FindObject(Of tPamPriemeryNaNahradu)(CriteriaOperator.Parse($"{NameOf(tNahrada.PracPomer)}=? And {NameOf(tNahrada.Kvartal)}=? And {NameOf(tNahrada.Rok)}=?", PracPomer.Oid, kvartal, rok))
+                        Dim Nahrada = uowEcosun.FindObject(Of tPamPriemeryNaNahradu)(CriteriaOperator.Parse($"{NameOf(tPamPriemeryNaNahradu.PracPomer)}=? And {NameOf(tPamPriemeryNaNahradu.Kvartal)}=? And {NameOf(tPamPriemeryNaNahradu.Rok)}=?", PracPomer.Oid, kvartal, rok))
                         ' A new average takes its start date from DajPlatnostOd. An existing
                         ' one keeps its own start date, and only Priemer is updated.
                         If Nahrada Is Nothing Then
@@ -240,7 +240,7 @@ Partial Public Class ImportJRS
                         ' Code 532 is never imported; it is dropped before the mapping.
                         If mzdovyKoddBw = "532" Then Continue For
                         If zmluva = 0 Then Continue For
-                        PracPomer = uowEcosun.FindObject(Of tPamPracovnyPomer)(CriteriaOperator.Parse($"{NameOf(tKmen.Cislo)}=?", zmluva))
+                        PracPomer = uowEcosun.FindObject(Of tPamPracovnyPomer)(CriteriaOperator.Parse($"{NameOf(tPamPracovnyPomer.Cislo)}=?", zmluva))
                         If PracPomer Is Nothing Then Continue For
                         Dim mzdovyKodNovy As String = String.Empty
                         Select Case mzdovyKoddBw

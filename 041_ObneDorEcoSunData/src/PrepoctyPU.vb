@@ -600,8 +600,8 @@ colPD.OrderBy(Function(x) x.Datum).
     Public Shared Function DajCriteriaDennikPrecislovanie() As CriteriaOperator
 
         Return CriteriaOperator.Parse($"{NameOf(tDennikDoklad.Polozky)}.Count > 0 " &
-                                                        $"And {NameOf(tDennikDoklad.Polozky)}[{NameOf(tBaseDennikPol.Modul)} = ?].Count = {NameOf(tDennikDoklad.Polozky)}.Count " &
-                                                        $"And {NameOf(tDennikDoklad.Polozky)}[{NameOf(tDennikPol.Saldo)} Is Not Null Or {NameOf(tDennikPol.Uhrada)} Is Not Null].Count = 0", 1)
+                                                        $"And {NameOf(tDennikDoklad.Polozky)}[{NameOf(tDennik.Modul)} = ?].Count = {NameOf(tDennikDoklad.Polozky)}.Count " &
+                                                        $"And {NameOf(tDennikDoklad.Polozky)}[{NameOf(tDennikBase.Saldo)} Is Not Null Or {NameOf(tDennikBase.Uhrada)} Is Not Null].Count = 0", 1)
 
     End Function
 

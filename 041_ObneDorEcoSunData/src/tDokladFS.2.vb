@@ -282,10 +282,10 @@ Partial Public MustInherit Class tDokladFS
 
         If MadatDal = "MaDat" Then
             If ZakladDph = "Zaklad" Then
-                kont.Ucet = uowPolozky.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse($"{NameOf(tUcetUD.Ucet)} = ?", "32410"))
+                kont.Ucet = uowPolozky.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse($"{NameOf(tUcetAnalytika.Ucet)} = ?", "32410"))
                 kont.MaDat = polozka.CenaDph
             Else
-                kont.Ucet = uowPolozky.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse($"{NameOf(tUcetUD.Ucet)} = ?", "324343"))
+                kont.Ucet = uowPolozky.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse($"{NameOf(tUcetAnalytika.Ucet)} = ?", "324343"))
                 kont.MaDat = (polozka.CenaDph - polozka.CenaBezDph) * -1
             End If
         Else
@@ -293,7 +293,7 @@ Partial Public MustInherit Class tDokladFS
                 kont.Ucet = polozka.DokladVE.Ucet
                 kont.Dal = polozka.CenaDph
             Else
-                kont.Ucet = uowPolozky.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse($"{NameOf(tUcetUD.Ucet)} = ?", "34320"))
+                kont.Ucet = uowPolozky.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse($"{NameOf(tUcetAnalytika.Ucet)} = ?", "34320"))
                 kont.Dal = (polozka.CenaDph - polozka.CenaBezDph) * -1
             End If
         End If

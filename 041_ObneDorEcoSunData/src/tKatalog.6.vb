@@ -22,7 +22,7 @@ Partial Public Class tKatalog
 
         ' An existing record refreshes only Charakter, Cislo and Nazov when LorreRex is set. A
         ' new record always gets the full copy from the parent.
-        If Not NovyZaznam AndAlso SpolocneAppData.LorreRex Then
+        If Not NovyZaznam AndAlso oAplikaciaData.SpolocneAppData.LorreRex Then
             Return
         Else
             Nazov2 = RodicKatalog.Nazov2

@@ -24,6 +24,14 @@ Public Class tPokladnicnyDokladPol
 
 #End Region
 
+    ' The constructor the callers use (New tPokladnicnyDokladPol(uow)); the line's validator is attached as
+    ' tPokladnicnyDoklad attaches its own.
+    Public Sub New(ByVal session As UnitOfWorkEcoSun)
+        MyBase.New(session)
+
+        Me.InitValidator(ValidatorGlobal.PridajValidator(New tPokladnicnyDokladPolValidator))
+    End Sub
+
 #Region "Atribúty"
 
     ''' <summary>

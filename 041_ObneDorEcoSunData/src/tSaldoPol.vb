@@ -1049,23 +1049,23 @@ Partial Public Class tSaldoPol
                             ' RO accounts are looked up by code. An empty gain setting clears
                             ' Ucet, while an empty loss setting leaves Ucet as it was.
                             If Not String.IsNullOrEmpty(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.RoUcetKurzovehoZisku) Then
-                                PolozkaKR.Ucet = Uow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tUctDokladPol.Ucet)), AplikaciaDataEcoSun.Nastavenia.GlobalOasis.RoUcetKurzovehoZisku))
+                                PolozkaKR.Ucet = Uow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tUcetAnalytika.Ucet)), AplikaciaDataEcoSun.Nastavenia.GlobalOasis.RoUcetKurzovehoZisku))
                             Else
                                 PolozkaKR.Ucet = Nothing
                             End If
                         Else
                             If String.IsNullOrEmpty(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.RoUcetKurzovejStraty) = False Then
-                                PolozkaKR.Ucet = Uow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tUctDokladPol.Ucet)), AplikaciaDataEcoSun.Nastavenia.GlobalOasis.RoUcetKurzovejStraty))
+                                PolozkaKR.Ucet = Uow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tUcetAnalytika.Ucet)), AplikaciaDataEcoSun.Nastavenia.GlobalOasis.RoUcetKurzovejStraty))
                             End If
                         End If
                     Else
                         If PolozkaKR.Uhrada < 0 Then
                             If String.IsNullOrEmpty(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.RoUcetKurzovejStraty) = False Then
-                                PolozkaKR.Ucet = Uow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tUctDokladPol.Ucet)), AplikaciaDataEcoSun.Nastavenia.GlobalOasis.RoUcetKurzovejStraty))
+                                PolozkaKR.Ucet = Uow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tUcetAnalytika.Ucet)), AplikaciaDataEcoSun.Nastavenia.GlobalOasis.RoUcetKurzovejStraty))
                             End If
                         Else
                             If Not String.IsNullOrEmpty(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.RoUcetKurzovehoZisku) Then
-                                PolozkaKR.Ucet = Uow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tUctDokladPol.Ucet)), AplikaciaDataEcoSun.Nastavenia.GlobalOasis.RoUcetKurzovehoZisku))
+                                PolozkaKR.Ucet = Uow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tUcetAnalytika.Ucet)), AplikaciaDataEcoSun.Nastavenia.GlobalOasis.RoUcetKurzovehoZisku))
                             Else
                                 PolozkaKR.Ucet = Nothing
                             End If
