@@ -17,14 +17,14 @@ Partial Friend NotInheritable Class PeppolExportImport
 
         Dim existujuciDoklad As Object
         If jePreddavkova Then
-            Dim kriteriumPreddavok = CriteriaOperator.Parse($"{tDokladOVPFD.C_CisloKV} = ? And {tDokladOVPFD.C_Organizacia}.{tOrganizacia.C_Oid} = ? And {tDokladOVPFD.C_PF} = ?", cislo, dodavatel.Oid, True)
+            Dim kriteriumPreddavok = CriteriaOperator.Parse($"{NameOf(tDokladOVPFD.CisloKV)} = ? And {NameOf(tDokladOVPFD.Organizacia)}.{NameOf(tOrganizacia.Oid)} = ? And {NameOf(tDokladOVPFD.PF)} = ?", cislo, dodavatel.Oid, True)
             existujuciDoklad = nastavenie.Uow.FindObject(Of tDokladOVPFD)(kriteriumPreddavok)
             If existujuciDoklad Is Nothing Then
-                Dim kriteriumPreddavkovyDoklad = CriteriaOperator.Parse($"{tDokladPDFD.C_CisloKV} = ? And {tDokladPDFD.C_Organizacia}.{tOrganizacia.C_Oid} = ?", cislo, dodavatel.Oid)
+                Dim kriteriumPreddavkovyDoklad = CriteriaOperator.Parse($"{NameOf(tDokladPDFD.CisloKV)} = ? And {NameOf(tDokladPDFD.Organizacia)}.{NameOf(tOrganizacia.Oid)} = ?", cislo, dodavatel.Oid)
                 existujuciDoklad = nastavenie.Uow.FindObject(Of tDokladPDFD)(kriteriumPreddavkovyDoklad)
             End If
         Else
-            Dim kriterium = CriteriaOperator.Parse($"{tDokladPE.C_CisloKV} = ? And {tDokladPE.C_Organizacia}.{tOrganizacia.C_Oid} = ?", cislo, dodavatel.Oid)
+            Dim kriterium = CriteriaOperator.Parse($"{NameOf(tDokladPE.CisloKV)} = ? And {NameOf(tDokladPE.Organizacia)}.{NameOf(tOrganizacia.Oid)} = ?", cislo, dodavatel.Oid)
             existujuciDoklad = nastavenie.Uow.FindObject(Of tDokladPE)(kriterium)
         End If
         If existujuciDoklad IsNot Nothing Then logAThrowEx($"Prijatý doklad '{cislo}' od organizácie '{dodavatel.Nazov}' už v EcoSun existuje.")
@@ -228,7 +228,7 @@ Partial Friend NotInheritable Class PeppolExportImport
     Private Function NajdiKartuKatalogu(uow As UnitOfWorkEcoSun, katalog As tKatalog, cielovySklad As tSklad, poradie As Integer) As tKarta
         ' InTransaction also finds cards created earlier in this unit of work, so a later line
         ' for the same catalog reuses the card instead of creating another.
-        If cielovySklad IsNot Nothing Then Return uow.FindObject(Of tKarta)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{tKarta.C_Katalog} = ? And {tKarta.C_Sklad} = ?", katalog, cielovySklad))
+        If cielovySklad IsNot Nothing Then Return uow.FindObject(Of tKarta)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)} = ? And {NameOf(tKarta.Sklad)} = ?", katalog, cielovySklad))
         ' Without a target warehouse, the card is unambiguous only if the catalog has exactly
         ' one. More than one stops the import, and none returns Nothing.
         Dim query = New XPQuery(Of tKarta)(uow, True)
@@ -249,7 +249,7 @@ Partial Friend NotInheritable Class PeppolExportImport
         ' When enabled, the partner's number matched directly as an own catalog number is
         ' returned before any candidate check.
         If kartyHladatPodlaCislaKartyPartnera AndAlso Not String.IsNullOrWhiteSpace(cisloDodavatela) Then
-            Dim katalogPodlaCislaPartnera = uow.FindObject(Of tKatalog)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{tKatalog.C_Cislo} = ?", cisloDodavatela.Trim()))
+            Dim katalogPodlaCislaPartnera = uow.FindObject(Of tKatalog)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{NameOf(tKatalog.Cislo)} = ?", cisloDodavatela.Trim()))
             If katalogPodlaCislaPartnera IsNot Nothing Then Return katalogPodlaCislaPartnera
         End If
 
@@ -260,17 +260,17 @@ Partial Friend NotInheritable Class PeppolExportImport
                                   If katalog IsNot Nothing Then kandidati.Add(Tuple.Create(katalog, popis))
                               End Sub
         If Not String.IsNullOrWhiteSpace(cisloOdberatela) Then
-            pridajKandidata(uow.FindObject(Of tKatalog)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{tKatalog.C_Cislo} = ?", cisloOdberatela.Trim())), "BT-156")
+            pridajKandidata(uow.FindObject(Of tKatalog)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{NameOf(tKatalog.Cislo)} = ?", cisloOdberatela.Trim())), "BT-156")
         End If
         If Not String.IsNullOrWhiteSpace(cisloDodavatela) AndAlso dodavatel IsNot Nothing Then
-            Dim relacia = uow.FindObject(Of tOrganizaciaRelacia)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{tOrganizaciaRelacia.C_Organizacia} = ? And {tOrganizaciaRelacia.C_KatalogoveCislo} = ?", dodavatel, cisloDodavatela.Trim()))
+            Dim relacia = uow.FindObject(Of tOrganizaciaRelacia)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{NameOf(tOrganizaciaRelacia.Organizacia)} = ? And {NameOf(tOrganizaciaRelacia.KatalogoveCislo)} = ?", dodavatel, cisloDodavatela.Trim()))
             pridajKandidata(relacia?.Katalog, "BT-155")
         End If
         ' Only scheme 0160 (GTIN) is treated as a barcode. It is checked against the catalog's
         ' GTIN and EAN fields, then against the EAN table.
         If String.Equals(schemaStandardnehoIdentifikatora?.Trim(), "0160", StringComparison.OrdinalIgnoreCase) AndAlso Not String.IsNullOrWhiteSpace(standardnyIdentifikator) Then
-            Dim katalog = uow.FindObject(Of tKatalog)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{tKatalog.C_GTIN} = ? Or {tKatalog.C_EAN} = ?", standardnyIdentifikator.Trim(), standardnyIdentifikator.Trim()))
-            If katalog Is Nothing Then katalog = uow.FindObject(Of tEANKarty)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{tEANKarty.C_Ean} = ?", standardnyIdentifikator.Trim()))?.Katalog
+            Dim katalog = uow.FindObject(Of tKatalog)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{NameOf(tKatalog.GTIN)} = ? Or {NameOf(tKatalog.EAN)} = ?", standardnyIdentifikator.Trim(), standardnyIdentifikator.Trim()))
+            If katalog Is Nothing Then katalog = uow.FindObject(Of tEANKarty)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{NameOf(tEANKarty.Ean)} = ?", standardnyIdentifikator.Trim()))?.Katalog
             pridajKandidata(katalog, "BT-157")
         End If
 
@@ -299,7 +299,7 @@ Partial Friend NotInheritable Class PeppolExportImport
 
         ' An existing catalog with this number is reused and vytvoreny stays False, so the
         ' caller reports only a new card.
-        Dim existujuciKatalog = uow.FindObject(Of tKatalog)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{tKatalog.C_Cislo} = ?", cislo))
+        Dim existujuciKatalog = uow.FindObject(Of tKatalog)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{NameOf(tKatalog.Cislo)} = ?", cislo))
         If existujuciKatalog IsNot Nothing Then Return existujuciKatalog
 
         Dim katalog As New tKatalog(uow) With {

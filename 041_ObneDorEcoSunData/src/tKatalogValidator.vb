@@ -683,7 +683,7 @@ Public Class tKatalogValidator
                                 Dim najdeny = New XPQuery(Of tKatalog)(newUOW) _
                                                .Where(Function(kat) kat.Cislo = cislo AndAlso kat.VariantTyp = katalog.VariantTyp OrElse
                                                           kat.VariantTyp = 20 AndAlso kat.VariantTyp = katalog.VariantTyp AndAlso kat.VariantKod = katalog.VariantKod AndAlso kat.Cislo = cislo & "-" & katalog.VariantKod) _
-                                               .Select(Function(kat) New pm(Of Guid, String, tKatalog.eVariantTyp)(kat.Oid, kat.Cislo, kat.VariantTyp)).FirstOrDefault
+                                               .Select(Function(kat) New With {kat.Oid, kat.Cislo, kat.VariantTyp}).FirstOrDefault
 
                                 ' A new variant card relies only on the typed match above. Any
                                 ' other card also falls back to a match on the number alone,
@@ -693,7 +693,7 @@ Public Class tKatalogValidator
 
                                     najdeny = New XPQuery(Of tKatalog)(newUOW) _
                                                .Where(Function(kat) kat.Cislo = cislo) _
-                                               .Select(Function(kat) New pm(Of Guid, String, tKatalog.eVariantTyp)(kat.Oid, kat.Cislo, kat.VariantTyp)).FirstOrDefault
+                                               .Select(Function(kat) New With {kat.Oid, kat.Cislo, kat.VariantTyp}).FirstOrDefault
 
                                 End If
 
@@ -783,7 +783,7 @@ Public Class tKatalogValidator
                                 Dim najdeny = New XPQuery(Of tKatalog)(newUOW) _
                                                .Where(Function(kat) kat.Cislo = cislo AndAlso kat.VariantTyp = katalog.VariantTyp OrElse
                                                           kat.VariantTyp = 20 AndAlso kat.VariantTyp = katalog.VariantTyp AndAlso kat.VariantKod = katalog.VariantKod AndAlso kat.Cislo = cislo & "-" & katalog.VariantKod) _
-                                               .Select(Function(kat) New pm(Of Guid, String, tKatalog.eVariantTyp)(kat.Oid, kat.Cislo, kat.VariantTyp)).FirstOrDefault
+                                               .Select(Function(kat) New With {kat.Oid, kat.Cislo, kat.VariantTyp}).FirstOrDefault
 
 
                                 If najdeny Is Nothing AndAlso (Not katalog.NovyZaznam OrElse
@@ -791,7 +791,7 @@ Public Class tKatalogValidator
 
                                     najdeny = New XPQuery(Of tKatalog)(newUOW) _
                                                .Where(Function(kat) kat.Cislo = cislo) _
-                                               .Select(Function(kat) New pm(Of Guid, String, tKatalog.eVariantTyp)(kat.Oid, kat.Cislo, kat.VariantTyp)).FirstOrDefault
+                                               .Select(Function(kat) New With {kat.Oid, kat.Cislo, kat.VariantTyp}).FirstOrDefault
 
                                 End If
 
