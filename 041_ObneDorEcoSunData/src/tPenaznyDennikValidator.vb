@@ -83,14 +83,14 @@ Public Class tPenaznyDennikValidator
                     ' For entries without VAT, all split rows, including VAT rows, must add up to
                     ' Prijem + Vydaj.
                     If Doklad.NieJeDPH Then
-                        ciastkaRozuctovania = Doklad.Rozuctovanie.Sum(Function(x) x.Ciastka)
-                        vysl = (Doklad.Rozuctovanie.Where(Function(x) x.DPH = False).Sum(Function(x) x.Ciastka) <> (Doklad.Prijem + Doklad.Vydaj))
+                        ciastkaRozuctovania = Doklad.Rozuctovanie.Cast(Of tPenaznyDennikRozuctovanie)().Sum(Function(x) x.Ciastka)
+                        vysl = (Doklad.Rozuctovanie.Cast(Of tPenaznyDennikRozuctovanie)().Where(Function(x) x.DPH = False).Sum(Function(x) x.Ciastka) <> (Doklad.Prijem + Doklad.Vydaj))
 
                     Else
                         ' For entries with VAT, only non-VAT rows count, and they must add up to
                         ' Zaklad.
-                        ciastkaRozuctovania = Doklad.Rozuctovanie.Where(Function(x) x.DPH = False).Sum(Function(x) x.Ciastka)
-                        vysl = (Doklad.Rozuctovanie.Where(Function(x) x.DPH = False).Sum(Function(x) x.Ciastka) <> Doklad.Zaklad)
+                        ciastkaRozuctovania = Doklad.Rozuctovanie.Cast(Of tPenaznyDennikRozuctovanie)().Where(Function(x) x.DPH = False).Sum(Function(x) x.Ciastka)
+                        vysl = (Doklad.Rozuctovanie.Cast(Of tPenaznyDennikRozuctovanie)().Where(Function(x) x.DPH = False).Sum(Function(x) x.Ciastka) <> Doklad.Zaklad)
                     End If
 
                     ' Only the sum is rounded to cents, and the tolerance then demands an exact
