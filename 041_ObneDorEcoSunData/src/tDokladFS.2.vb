@@ -157,7 +157,7 @@ Partial Public MustInherit Class tDokladFS
             ' The correction line is handled even when Dph is 0. With GenDavZlucitKorekciuDPH, the
             ' rounded base is spread into the existing item postings and no separate line is made.
             If Uow.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.GenDavZlucitKorekciuDPH Then
-                Dim mdDl As eMdDl = If(TpohMD, eMdDl.Madat, eMdDl.Dal)
+                Dim mdDl As eMdDl = If(TpohMD, eMdDl.MD, eMdDl.DL)
                 Dim denn As eDennikModul = If(Tpoh = eTpoh.VE, eDennikModul.VE, eDennikModul.PE)
 
                 Dim korekcia As Decimal = Math.Round(poldph.Zaklad, 2, MidpointRounding.AwayFromZero)

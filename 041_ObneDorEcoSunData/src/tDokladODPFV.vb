@@ -1124,7 +1124,7 @@ Public Class tDokladODPFV
 	End Sub
 
 	Public Overrides Function TypNorritec() As eTypNorritec
-		Return If(PF, eTypNorritec.OpfVystavene, eTypNorritec.nedefinovane)
+		Return If(PF, eTypNorritec.PredfaktúryPohľadávky, eTypNorritec.Žiadne)
 	End Function
 
 	Public Overrides Sub NaplnSaldoPodlaTypuDokladu()

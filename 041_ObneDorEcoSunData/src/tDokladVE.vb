@@ -432,7 +432,7 @@ Public Class tDokladVE
 
             ' A missing link in the settings chain evaluates to Nothing and does not suppress
             ' the code.
-            If FormaUhrady <> eFormaUhrady.Prevodom AndAlso AplikaciaDataEcoSun.Nastavenia?.NastFenrevelTlacParam?.ParamTlacDokladFA?.TlacitQRIbaPrevPrikaz Then Return Nothing
+            If FormaUhrady <> eFormaUhrady.PP AndAlso AplikaciaDataEcoSun.Nastavenia?.NastFenrevelTlacParam?.ParamTlacDokladFA?.TlacitQRIbaPrevPrikaz Then Return Nothing
 
             ' A zero or negative amount to pay gives no code.
             If Not CType(MyBase.SumarPreTlac(0), tSumarPreTlac).CelkomKUhrade > 0 Then Return Nothing
@@ -1639,7 +1639,7 @@ Public Class tDokladVE
     Public Overrides Function TypNorritec() As eTypNorritec
 
         ' An invoice is a receivable. Anything else is a payable.
-        Dim rTyp As eTypNorritec = If(Me.FA = True, eTypNorritec.Pohladavka, eTypNorritec.Zavazok)
+        Dim rTyp As eTypNorritec = If(Me.FA = True, eTypNorritec.Pohľadávky, eTypNorritec.Záväzky)
 
         Return rTyp
 

@@ -935,7 +935,7 @@ Public Class tDph
                 Exit Sub
             End If
 
-            Dim lPV = If(Konstanty.InList(lDoklad.Tpoh, Konstanty.eTpohPrijataDPH), eDphPV.Prijate, eDphPV.Vydane)
+            Dim lPV = If(Konstanty.InList(lDoklad.Tpoh, Konstanty.eTpohPrijataDPH), eDphPV.Daň_na_vstupe, eDphPV.Daň_na_výstupe)
             Dim lZastupcovia = From n In DphKV
                                Where n.Pomer > 0
 

@@ -718,7 +718,7 @@ Partial Public Class tPenaznyDennik
       Get
          ' Only the cash-register agenda counts as a cash payment. Every other agenda is
          ' reported as a transfer. DennikDoklad and its AgendaDennik must be set.
-         Return If(DennikDoklad.AgendaDennik.Kod = eJUagenda.Pokladna, eFormaUhrady.Hotovost, eFormaUhrady.Prevodom)
+         Return If(DennikDoklad.AgendaDennik.Kod = eJUagenda.Pokladna, eFormaUhrady.HOT, eFormaUhrady.PP)
       End Get
    End Property
 
@@ -728,7 +728,7 @@ Partial Public Class tPenaznyDennik
          ' Credit covers positive income and also negative expense, for example Vydaj = -10
          ' gives Kreditna. Everything else is Debetna, including an entry where all amounts are
          ' zero.
-         Return If(Prijem > 0 Or PrijemCM > 0 Or Vydaj < 0 Or VydajCM < 0, eTypPlatbySaldo.Kreditna, eTypPlatbySaldo.Debetna)
+         Return If(Prijem > 0 Or PrijemCM > 0 Or Vydaj < 0 Or VydajCM < 0, eTypPlatbySaldo.Príjem, eTypPlatbySaldo.Výdaj)
       End Get
    End Property
 
@@ -753,7 +753,7 @@ Partial Public Class tPenaznyDennik
          ' not to write to the saldo. PredkontaciaPU is not persisted, so after a reload this
          ' branch is skipped.
          If Saldo Is Nothing And Uhrada Is Nothing And Not PredkontaciaPU Is Nothing Then
-            If PredkontaciaPU.ZapisDoNorritec <> eSaldoPolTyp.Nezapisujem Then Return PredkontaciaPU.ZapisDoNorritec
+            If PredkontaciaPU.ZapisDoNorritec <> eSaldoPolTyp.Žiadny Then Return PredkontaciaPU.ZapisDoNorritec
          End If
 
          ' This fallback also covers an entry that has a saldo created from another record but

@@ -788,9 +788,9 @@ koniec:
         If dokladFS IsNot Nothing Then
             ' Offsetting pairs are only built when the FS document has a HOT payment of kind
             ' Htovka that points to a source document.
-            Dim hot As tSaldoPol = dokladFS.Uhrady.Cast(Of tSaldoPol).Where(Function(u) u.FormaUhrady = eFormaUhrady.HOT AndAlso u.DruhPlatidla = eDruhPlatidla.Htovka AndAlso u.OidZdroj <> Guid.Empty).FirstOrDefault
+            Dim hot As tSaldoPol = dokladFS.Uhrady.Cast(Of tSaldoPol).Where(Function(u) u.FormaUhrady = eFormaUhrady.HOT AndAlso u.DruhPlatidla = eDruhPlatidla.Hotovost AndAlso u.OidZdroj <> Guid.Empty).FirstOrDefault
             If hot IsNot Nothing Then
-                For Each uhrada As tSaldoPol In dokladFS.Uhrady.Cast(Of tSaldoPol).Where(Function(uh) Not (uh.FormaUhrady = eFormaUhrady.HOT AndAlso uh.DruhPlatidla = eDruhPlatidla.Htovka) OrElse uh.OidZdroj = Guid.Empty)
+                For Each uhrada As tSaldoPol In dokladFS.Uhrady.Cast(Of tSaldoPol).Where(Function(uh) Not (uh.FormaUhrady = eFormaUhrady.HOT AndAlso uh.DruhPlatidla = eDruhPlatidla.Hotovost) OrElse uh.OidZdroj = Guid.Empty)
                     ' A non-zero foreign-currency payment amount takes precedence over the
                     ' domestic one.
                     Dim suma = If(uhrada.CmUhrada <> Nothing, uhrada.CmUhrada, uhrada.Uhrada)

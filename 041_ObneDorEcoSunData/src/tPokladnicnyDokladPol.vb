@@ -634,7 +634,7 @@ Public Class tPokladnicnyDokladPol
         Get
             ' Negative expense counts as received. For example, Vydaj = -50 gives Prijata, and
             ' an all-zero line gives Vydana.
-            Return CType(If(Prijem > 0 Or PrijemCM > 0 Or Vydaj < 0 Or VydajCM < 0, eTypPlatbySaldo.Prijata, eTypPlatbySaldo.Vydana), eTypPlatbySaldo)
+            Return CType(If(Prijem > 0 Or PrijemCM > 0 Or Vydaj < 0 Or VydajCM < 0, eTypPlatbySaldo.Príjem, eTypPlatbySaldo.Výdaj), eTypPlatbySaldo)
         End Get
     End Property
 
@@ -1169,7 +1169,7 @@ Public Class tPokladnicnyDokladPol
 
             If Not Saldo Is Nothing And Not Uhrada Is Nothing Then Return eSaldoPolTyp.Úhrada
             If Saldo Is Nothing And Uhrada Is Nothing And Not PredkontaciaPU Is Nothing Then
-                If PredkontaciaPU.ZapisDoNorritec <> eSaldoPolTyp.Prázdny Then Return CType(PredkontaciaPU.ZapisDoNorritec, eSaldoPolTyp)
+                If PredkontaciaPU.ZapisDoNorritec <> eSaldoPolTyp.Žiadny Then Return CType(PredkontaciaPU.ZapisDoNorritec, eSaldoPolTyp)
             End If
             Return eSaldoPolTyp.Úhrada
         End Get
