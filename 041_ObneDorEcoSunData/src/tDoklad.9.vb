@@ -180,7 +180,7 @@ Partial Public MustInherit Class tDoklad
             ' All lines are renumbered in their current order, not just the ones after the
             ' gap. With step-10 numbering, 1 to 9 are always missing, so those documents are
             ' renumbered on every save and still come out as 10, 20, 30.
-            For Each p In PolozkyBase.Cast(Of Object).OrderBy(Function(l) CType(l, tPol).iPoradieRiadku)
+            For Each p As Object In PolozkyBase.Cast(Of Object).OrderBy(Function(l) CType(l, tPol).iPoradieRiadku)
                 Dim pol = CType(p, tPol)
                 If Uow.AplikaciaData.SpolocneAppData.Zalsania AndAlso TypeOf Me Is tDokladODPFV Then
                     pol.iPoradieRiadku = cisSlovene

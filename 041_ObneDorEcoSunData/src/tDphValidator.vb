@@ -41,7 +41,7 @@ Public Class tDphValidator
                 If Not (doklad.PrenosDphRok = eDphRok.Nasledujuci) Then
                     'ak uz bol uzavrety vykaz nedovolit to vratit
                     'momentanne je puiste ak v nasledujucom roku je uzavrety, ale chyba v rozsirenej modif informacia ,ze bola rozbaleny, my nemame informaciu, ze bol rozbaleny, ale sme si naisto, ze nie je, lebo v nasledujucom roku nemoze byt modifikovane
-                    Dim dokladOtocenyRok = doklad.DphAktualnyRok(True)
+                    Dim dokladOtocenyRok = doklad.DphDalsiRok(True)
 
                     ' A counterpart with no return, or with an open return, passes.
                     If dokladOtocenyRok IsNot Nothing AndAlso dokladOtocenyRok.Vykaz?.Uzavrety Then
@@ -198,7 +198,7 @@ Public Class tDphValidator
                 Me.Sprava = $"Položku DPH nie je možné vymazať, pretože je zaradená do uzavretého výkazu. Popis: '{doklad?.Vykaz?.Popis}', Oid: '{doklad?.Vykaz?.Oid}'."
                 Return False
             End If
-            Dim dokladOtocenyRok = doklad.DphAktualnyRok(False)
+            Dim dokladOtocenyRok = doklad.DphDalsiRok(False)
             If dokladOtocenyRok IsNot Nothing AndAlso dokladOtocenyRok.Vykaz?.Uzavrety = True Then
                 Me.Sprava = $"Položku DPH nie je možné vymazať, pretože je zaradená do uzavretého výkazu v nasledujúcom roku. Popis: '{doklad?.Vykaz?.Popis}', Oid: '{doklad?.Vykaz?.Oid}', Nasledujúci rok: {dokladOtocenyRok?.oAplikaciaData?.Rok}, Popis: '{dokladOtocenyRok?.Vykaz?.Popis}', Oid: '{dokladOtocenyRok?.Vykaz?.Oid}'."
                 Return False

@@ -327,7 +327,7 @@ Partial Public Class tKatalog
         Dim nodeDict = vsetkyNodes.ToDictionary(Function(n) n.Oid)
         Dim vyslednecesty As New List(Of String)
 
-        For Each oid In oidList
+        For Each oid As Guid In oidList
             ' Oids not present among the nodes are skipped.
             If Not nodeDict.ContainsKey(oid) Then Continue For
 

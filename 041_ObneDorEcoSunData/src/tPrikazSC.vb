@@ -927,7 +927,7 @@ Public Class tPrikazSC
             'ak 1. cesta a statOd<>statDo
             If i = 0 AndAlso currentCes.SCStatOd.Oid <> currentCes.SCStatDo.Oid AndAlso currentCes.SCOdchod.Date < nextCes.SCOdchod.Date Then
                 ' ak 1. cesta trvala viac ako 1 den tak sa prechadza na dalsie cesty
-                For j = 0 To DateDiff(DateInterval.Day, currentCes.SCOdchod.Date, nextCes.SCOdchod.Date).ToInt() - 1
+                For j = 0 To CInt(DateDiff(DateInterval.Day, currentCes.SCOdchod.Date, nextCes.SCOdchod.Date)) - 1
                     ' The loop covers the calendar days from the first departure up to the day
                     ' before the next segment departs. Example: departure on the 3rd and next
                     ' departure on the 5th give the 3rd and the 4th.
@@ -969,7 +969,7 @@ Public Class tPrikazSC
                 Next
             ElseIf i > 0 AndAlso i < SluzobnaCesta.Count - 1 Then
                 'ak sa jedna o usekovu cestu tak prechadza na dalsie podmienky
-                For j = 0 To DateDiff(DateInterval.Day, currentCes.SCOdchod, nextCes.SCOdchod).ToInt()
+                For j = 0 To CInt(DateDiff(DateInterval.Day, currentCes.SCOdchod, nextCes.SCOdchod))
                     ' DateDiff counts whole elapsed days between the two departure times, so
                     ' the clock times matter. 5th 10:00 to 7th 12:00 gives the 5th to the 7th.
                     ' 5th 10:00 to 7th 09:00 gives the 5th and the 6th.
