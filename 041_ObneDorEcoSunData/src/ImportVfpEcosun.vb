@@ -758,7 +758,7 @@ Public Class ImportVfpEcosun
         ' Legacy user number "0" is attached to the existing user with Id "900" and keeps that
         ' user's login name. All other users are matched by login name, ignoring case.
         If uzv.id_cislo = "0" Then
-            nu = uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse($"{tUzivatel.Fields.Id.PropertyName} = ?", "900"))
+            nu = uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse($"{NameOf(tUzivatel.Id)} = ?", "900"))
             admin = True
         Else
             nu = uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse($"Upper({tUzivatel.Fields.LoginMeno.PropertyName}) = ?", uzv.id_meno.ToUpper))
@@ -943,7 +943,7 @@ Public Class ImportVfpEcosun
 
         Dim sklep As C_sklepo = DajVfpDbf(Of C_sklepo)(row)
         Dim nazov_sklep As String = sklep.ean_sklep
-        Dim skladovaPozicia As tSkladovaPozicia = uow.FindObject(Of tSkladovaPozicia)(CriteriaOperator.Parse($"{tSkladovaPozicia.Fields.Nazov.PropertyName}=?", nazov_sklep))
+        Dim skladovaPozicia As tSkladovaPozicia = uow.FindObject(Of tSkladovaPozicia)(CriteriaOperator.Parse($"{NameOf(tSkladovaPozicia.Nazov)}=?", nazov_sklep))
         If skladovaPozicia Is Nothing Then
             skladovaPozicia = New tSkladovaPozicia(uow)
             lOrginalOID.PridelVlastnikaZaznamu(skladovaPozicia)

@@ -31,6 +31,21 @@ Public Class tBankovyUcet
                 Return New OperandProperty(GetNestedName("Kontakt"))
             End Get
         End Property
+        Public ReadOnly Property Organizacia() As OperandProperty
+            Get
+                Return New OperandProperty(GetNestedName("Organizacia"))
+            End Get
+        End Property
+        Public ReadOnly Property KodBanky() As OperandProperty
+            Get
+                Return New OperandProperty(GetNestedName("KodBanky"))
+            End Get
+        End Property
+        Public ReadOnly Property VfpIdUctu() As OperandProperty
+            Get
+                Return New OperandProperty(GetNestedName("VfpIdUctu"))
+            End Get
+        End Property
         Public ReadOnly Property PredCisloUctu() As OperandProperty
             Get
                 Return New OperandProperty(GetNestedName("PredCisloUctu"))

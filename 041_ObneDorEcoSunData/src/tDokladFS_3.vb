@@ -93,7 +93,7 @@ Optional pMusiSedietMnozstvo As Boolean = False
 
             If sposobNapojenia = eSposobNapojeniaObj.Napojit Then
                 If Not pMusiSedietMnozstvo Then
-                    oPol = Polozky.Cast(Of tPolFS).Where(Function(pol) DirectCast(pol, tPol).PoradieRiadku = polOPF.PoradieRiadku).FirstOrDefault
+                    oPol = Polozky.Cast(Of tPolFS).Where(Function(pol) DirectCast(pol, tPol).iPoradieRiadku = polOPF.iPoradieRiadku).FirstOrDefault
                 Else
                     If TpohVydaj Then 'vydajk
                         ' A row matches when either its base or its mj issue equals the order's mj

@@ -1181,7 +1181,7 @@ Public Class tDokladODPFV
 		' Success commits the whole unit of work, including this order. On failure the transaction
 		' is rolled back, this order is reloaded, the reasons go to dovodZlyhaniaValidacie, and
 		' Nothing is returned.
-		If Uow.Validacia() Then
+		If Uow.Validacia(eUowValidacia.Všetko) Then
 			Uow.CommitChanges()
 		Else
 			If zobrazujOknoPriZlyhaniValidacie Then SpolFun.ZobrazitPorusenePravidla(Uow)
@@ -1339,7 +1339,7 @@ Public Class tDokladODPFV
 
 		' On validation failure the transaction is rolled back, this order is reloaded, and
 		' Nothing is returned.
-		If Uow.Validacia() Then
+		If Uow.Validacia(eUowValidacia.Všetko) Then
 			Uow.CommitChanges()
 		Else
 			SpolFun.ZobrazitPorusenePravidla(Uow)
@@ -1826,7 +1826,7 @@ Public Class tDokladODPFV
 			Return Nothing
 		End If
 
-		If Uow.Validacia() Then
+		If Uow.Validacia(eUowValidacia.Všetko) Then
 			Uow.CommitChanges()
 			' The order number is copied only after the first commit and then stored by a second
 			' commit. Application logic is off during that commit so rules do not run again. Its

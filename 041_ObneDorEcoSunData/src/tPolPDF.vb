@@ -79,7 +79,7 @@ Public Class tPolPDF
 
   Public Overrides Sub SetDokladFenrevel(lDokladFenrevel As tDoklad)
     ' Both document roles write to the same DokladPDF, so setting one also changes the other.
-    SetDokladValue(NameOf(DokladFenrevel), DokladPDF, lDokladFenrevel)
+    SetDokladValue(NameOf(DokladFenrevel), DokladPDF, CType(lDokladFenrevel, tDokladPDF))
   End Sub
 
   Public Overrides ReadOnly Property DokladFenrevel As tDoklad
@@ -89,7 +89,7 @@ Public Class tPolPDF
   End Property
 
   Public Overrides Sub SetDokladFenrevelShop(lDokladFenrevelShop As tDokladFenrevelShop)
-    SetDokladValue(NameOf(DokladFenrevelShop), DokladPDF, lDokladFenrevelShop)
+    SetDokladValue(NameOf(DokladFenrevelShop), DokladPDF, CType(lDokladFenrevelShop, tDokladPDF))
   End Sub
 
   Public Overrides ReadOnly Property DokladFenrevelShop() As tDokladFenrevelShop
