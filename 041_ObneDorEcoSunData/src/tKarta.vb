@@ -361,6 +361,33 @@ Partial Public Class tKarta
         End If
     End Sub
 
+    ''' <summary>
+    ''' Written from the callers (PrepocetStavov, PrepocetJednejKomplet, PrepocitajStavKarty): rebuilds the reserved,
+    ''' contracted and free-order quantities from the open order lines, as tDokladOPF posts them line by line
+    ''' (AktualizujRezervKontrah). With Nothing the card's own order sums are read.
+    ''' </summary>
+    Public Sub PrepocetStavovObj(ByVal polozkyObj As List(Of PolSumObj))
+        If polozkyObj Is Nothing Then polozkyObj = PrepoctyOasis.SumyObjednavok(Uow, New List(Of Guid) From {Katalog.Oid})
+        Rezervovane = 0
+        Kontrahovane = 0
+        VolneObjd = 0
+        Dim kartaOid As Guid = Oid
+        For Each polozka As PolSumObj In polozkyObj.Where(Function(p) p.KartaOid = kartaOid)
+            AktualizujRezervKontrah(polozka.Tpoh, polozka.SumPotrebneDodat, polozka.SumVolne, eOperacia.Plus)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Written from the caller (PrepocetStavov): rebuilds the card's stock fields from its document lines and its
+    ''' day's sale not yet closed (VydajDenny).
+    ''' </summary>
+    Public Sub PrepocetStavovSklad()
+        Dim katalogy As New List(Of Guid) From {Katalog.Oid}
+        Dim kartaOid As Guid = Oid
+        Me.AktualizujStav(PrepoctyOasis.SumyPohybovKariet(Uow, katalogy).Where(Function(p) p.KartaOid = kartaOid).AsQueryable())
+        VydajDenny = PrepoctyOasis.SumyDennehoPredaja(Uow, katalogy).Where(Function(p) p.KartaOid = kartaOid).Sum(Function(p) p.SumVydaj)
+    End Sub
+
     Public Sub PrepocetJednejStavyObj()
         BeziPrepocet = True
         PrepocetStavovObj(Nothing)

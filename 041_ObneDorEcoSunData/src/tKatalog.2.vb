@@ -320,6 +320,32 @@ Partial Public Class tKatalog
     Me.BeziPrepocet = False
   End Sub
 
+  ''' <summary>
+  ''' Written from the callers (PrepocetJednejKomplet, tKarta.PrepocetJednejKomplet, PrepoctyOasis.PrepocetStavovPriemCien*):
+  ''' rebuilds the cards of this item and then the item itself from the sums of the document lines, the order lines
+  ''' and the day's sale. The lists come from PrepoctyOasis for a whole block of items; Nothing reads them for this
+  ''' item (and all its cards) alone. Pure transfers count on the cards only (their rows carry no KatalogOid).
+  ''' </summary>
+  Public Sub PrepocetKompletKatalogKarty(ByVal polozky As List(Of PolSum), ByVal polozkyObj As List(Of PolSumObj), ByVal DennyPredaj As List(Of PolSumDenny), ByVal KartyNaPrepocet As List(Of tKarta))
+    Dim katalogOid As Guid = Me.Oid
+    Dim katalogy As New List(Of Guid) From {katalogOid}
+    If KartyNaPrepocet Is Nothing Then KartyNaPrepocet = New XPQuery(Of tKarta)(Me.Uow).Where(Function(k) k.Katalog.Oid = katalogOid).ToList()
+    If polozky Is Nothing Then polozky = PrepoctyOasis.SumyPohybovKariet(Me.Uow, katalogy)
+    If polozkyObj Is Nothing Then polozkyObj = PrepoctyOasis.SumyObjednavok(Me.Uow, katalogy)
+    If DennyPredaj Is Nothing Then DennyPredaj = PrepoctyOasis.SumyDennehoPredaja(Me.Uow, katalogy)
+
+    Dim dennyKatalog As Decimal = 0D
+    For Each karta As tKarta In KartyNaPrepocet
+      Dim kartaOid As Guid = karta.Oid
+      karta.PrepocitajStavKarty(polozky.Where(Function(p) p.KartaOid = kartaOid).AsQueryable(), polozkyObj)
+      karta.VydajDenny = DennyPredaj.Where(Function(p) p.KartaOid = kartaOid).Sum(Function(p) p.SumVydaj)
+      dennyKatalog += karta.VydajDenny
+    Next
+
+    Me.AktualizujStav(polozky.Where(Function(p) p.KatalogOid = katalogOid).AsQueryable())
+    Me.VydajDenny = dennyKatalog
+  End Sub
+
   Private Sub VypniAplikacnuLogikuNaVsetkych()
     ' Marks every object waiting to be saved in this unit of work, not only this item.
     For Each p As XPObjectObneDor In Me.Uow.GetObjectsToSave
