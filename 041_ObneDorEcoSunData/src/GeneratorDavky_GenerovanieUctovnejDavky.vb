@@ -183,7 +183,7 @@ Partial Public MustInherit Class GeneratorDavky
             den.Generovane = gdi.DatumDavky
             den.TypKontacie = kon.TypKontacie
 
-            If IsNotEmpty(somZOprPol) Then
+            If ExtensionsString.IsNotEmpty(somZOprPol) Then
                 den.Poznamka = "Opravná položka k faktúre číslo " & somZOprPol
             End If
 

@@ -84,7 +84,7 @@ Public Class UctZavierka
 
         ' Without hs, the first detail for the account is reused whatever its HS is.
         Dim detail As tUctZavDefiniciaDetail = CType(riadok.Detaily.NajdiObjekt(CriteriaOperator.Parse("Riadok=? and Ucet=?", riadok, lUcet)), tUctZavDefiniciaDetail)
-        If IsNotEmpty(hs) Then
+        If ExtensionsString.IsNotEmpty(hs) Then
             ' With hs, the lookup is repeated including HS.Cislo, so one account can have a
             ' separate detail for each HS.
             detail = CType(riadok.Detaily.NajdiObjekt(CriteriaOperator.Parse("Riadok=? and Ucet=? and HS.Cislo=?", riadok, lUcet, hs)), tUctZavDefiniciaDetail)
@@ -100,7 +100,7 @@ Public Class UctZavierka
         detail.Funkcia = Funkcia
         detail.Uplatnit = lUplatnit
         detail.Stlpec = lStlpec
-        If IsNotEmpty(hs) Then
+        If ExtensionsString.IsNotEmpty(hs) Then
             ' If no tHS has that number, FindObject returns Nothing and HS is cleared.
             detail.HS = Uow.FindObject(Of tHS)(CriteriaOperator.Parse("Cislo=?", hs))
         End If

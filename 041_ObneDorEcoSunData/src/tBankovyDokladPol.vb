@@ -421,7 +421,7 @@ Public Class tBankovyDokladPol
         Get
             ' A positive amount in either currency makes the line Pasiva. Zero or negative amounts
             ' in both make it Aktiva. Example: Ciastka = 0 and CiastkaCM = 50 gives Pasiva.
-            Return If(Ciastka > 0 Or CiastkaCM > 0, eTypPlatbySaldo.Pasiva, eTypPlatbySaldo.Aktiva)
+            Return If(Ciastka > 0 Or CiastkaCM > 0, eTypPlatbySaldo.Príjem, eTypPlatbySaldo.Výdaj)
         End Get
     End Property
 
@@ -461,7 +461,7 @@ Public Class tBankovyDokladPol
                 Return eSaldoPolTyp.Úhrada
             End If
             If Saldo Is Nothing And Uhrada Is Nothing And PredkontaciaPU IsNot Nothing Then
-                If PredkontaciaPU.ZapisDoNorritec <> eSaldoPolTyp.None Then
+                If PredkontaciaPU.ZapisDoNorritec <> eSaldoPolTyp.Žiadny Then
                     Return PredkontaciaPU.ZapisDoNorritec
                 End If
             End If

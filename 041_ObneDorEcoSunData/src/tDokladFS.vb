@@ -551,7 +551,7 @@ Partial Public MustInherit Class tDokladFS
 
         Dim lTpohMD As eMdDl = If(TpohMD, eMdDl.MD, eMdDl.DL)
         ' VE posts to the issued invoice journal and every other Tpoh to the received one.
-        Dim lTypDennika As eDennikModul = If(Tpoh = eTpoh.VE, eDennikModul.Vystavena_faktura, eDennikModul.Prijata_faktura)
+        Dim lTypDennika As eDennikModul = If(Tpoh = eTpoh.VE, eDennikModul.FV, eDennikModul.FD)
 
         Dim xpcKontacie = New XPCollectionSun(kontacie)
 

@@ -182,7 +182,7 @@ Public Class tDokladPIVI : Inherits tDokladFS
             VstupneDoklady = VyrobnyPrikaz.Pohyby.OfType(Of tDokladFS)().Select(Function(dok) dok).ToList()
         ElseIf PredHV AndAlso PrijemHV = False Then
             VstupneDoklady = VyrobnyPrikazPred.Pohyby.OfType(Of tDokladFS)().Select(Function(dok) dok).ToList()
-        ElseIf IsNotEmpty(CisloOP) Then
+        ElseIf ExtensionsString.IsNotEmpty(CisloOP) Then
 
             ' Without an order, documents sharing the same CisloOP form the set.
             VstupneDoklady = New XPQuery(Of tDokladFS)(Uow) _

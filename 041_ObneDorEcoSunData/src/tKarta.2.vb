@@ -48,7 +48,7 @@ Partial Public Class tKarta
                     Select x.Cislo).ToList
          ' With no central warehouse flagged the result is 0, and the second query with an empty
          ' Contains list is never run.
-         If String.IsNullOrEmpty(evq) Then
+         If evq Is Nothing OrElse evq.Count = 0 Then
             Return 0
          Else
             ' Cards of the same catalog item in every central warehouse count, including this card
