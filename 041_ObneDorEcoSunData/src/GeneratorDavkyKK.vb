@@ -24,7 +24,7 @@ Inherits GeneratorDavky
         ' Datum defaults to the last day of the year: 31 December for a calendar year, otherwise
         ' the fiscal year end.
         If uow.AplikaciaData.ROT.AppRok.JeKalendarny Then
-            Datum = New Date(uow.AplikaciaData.DajRok(uow.AplikaciaData.Rok), 12, 31)
+            Datum = New Date(uow.AplikaciaData.RokAkoInt(), 12, 31)
         Else
             Datum = uow.AplikaciaData.ROT.AppRok.RokuKoniec.Date
         End If

@@ -178,7 +178,7 @@ Partial Friend NotInheritable Class PeppolExportImport
             ' Pending objects in the unit of work are added so a partner created earlier in the
             ' same import is found again and not created twice; deleted ones are dropped.
             organizacie.AddRange(uow.GetObjectsToSave().OfType(Of tOrganizacia)())
-            organizacie.RemoveAll(Function(x) uow.IsDeleted(x))
+            organizacie.RemoveAll(Function(x) uow.IsObjectMarkedDeleted(x))
         End If
 
         ' A pending object can also come back from the query, so matches are grouped by Oid to

@@ -537,7 +537,7 @@ Public Class tDokladPDF
                     Else
                         ' The proportional quantity goes into TagNum1 only when the global
                         ' setting asks for units on advances.
-                        If Nastavenia.GlobalOasis.UplatnitMJvPF Then
+                        If Me.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.UplatnitMJvPF Then
                             lItemPDFF.TagNum1 = Matematicke.Round2(polozka.Vydaj_mj * percPrePreddavkovu)
                             lItemPDFF.MJ = lItemPDFF.Uow.GetObjectByOid(Of tMJ)(polozka.MJ)
                         End If

@@ -908,7 +908,7 @@ Public MustInherit Class tDphBase
                 End If
             End If
         End If
-        If [Global].StarySposobZaokruhlovaniaPreKoeficientDPH = False Then
+        If Me.AplikaciaDataEcoSun.Nastavenia.Global.StarySposobZaokruhlovaniaPreKoeficientDPH = False Then
             ' The interim coefficient is applied to the return amounts only after they have been
             ' rounded, so it multiplies rounded values. It is skipped for summary-only documents.
             ' It is also skipped for a Dph68D record that is settled against a record whose

@@ -21,7 +21,7 @@ Partial Public Class tKatalog
                                 ' work, and is not deleted, count towards the summary item's
                                 ' prices.
                                 Dim lKarty = Uow.GetObjectsToSave.OfType(Of tKarta).Where(Function(karta) karta.IsDeleted = False).ToList
-                                Dim llVarianty = VariantRodic.Varianty.Cast(Of tKatalog).Where(Function(katalog) lKarty.Any(Function(karta) karta.KatalogOid = katalog.Oid)).ToList
+                                Dim llVarianty = VariantRodic.Varianty.Cast(Of tKatalog).Where(Function(katalog) lKarty.Any(Function(karta) karta.Katalog.Oid = katalog.Oid)).ToList
 
                                 Select Case llVarianty.Count
                                     ' No variant has a pending card, so all three purchase prices
