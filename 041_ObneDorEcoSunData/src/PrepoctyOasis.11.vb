@@ -67,7 +67,7 @@ Partial Public Class PrepoctyOasis
     End Sub
 
 
-    Public Shared Function DajCenuZoZahranicnej(ByVal CenaZah As Decimal, ByVal Kurz As Decimal, ByVal lZaokruhlenie As eZaokruhlenie) As Decimal
+    Public Shared Function DajCenuZoZahranicnej(ByVal CenaZah As Decimal, ByVal Kurz As Decimal, Optional ByVal lZaokruhlenie As eZaokruhlenie = eZaokruhlenie.Matematicky) As Decimal
         ' A zero rate is treated as 1, so the price comes back unchanged instead of dividing by
         ' zero. For example, 100 at rate 25 gives 4.
         If Kurz = 0 Then Kurz = 1

@@ -341,10 +341,10 @@ colPD.OrderBy(Function(x) x.Datum).
                 ' Each record is committed on its own. After a cancel, the records not yet
                 ' reached keep their temporary numbers from the first pass.
                 uow.CommitChanges()
-                If Fw.Base.PomocneFunkcie.ProgressCancelled Then
+                If PomocneFunkcie.ProgressCancelled Then
                     ' The shared cancel flag is cleared here so the next run does not stop at
                     ' once.
-                    Fw.Base.PomocneFunkcie.ProgressCancelled = False
+                    PomocneFunkcie.ProgressCancelled = False
                     Exit For
                 End If
 
@@ -467,7 +467,7 @@ colPD.OrderBy(Function(x) x.Datum).
                     ' 1. fáza - spočítam, aké nové číslo bude každý doklad mať
                     For Each doklad In dennikDokladList
 
-                        If Fw.Base.PomocneFunkcie.ProgressCancelled Then Exit Sub
+                        If PomocneFunkcie.ProgressCancelled Then Exit Sub
 
                         ' zákaz prečíslovávania dokladu
                         If doklad.ZakazanySave OrElse DataSpolfunEcoSun.jeZamknutyMesiac(doklad.ObdobieMesiac.ToString, oAplikaciaData) Then
@@ -543,7 +543,7 @@ colPD.OrderBy(Function(x) x.Datum).
 
                     ' 2. fáza iba prečíslujem
                     For i As Integer = 0 To stopka
-                        If Fw.Base.PomocneFunkcie.ProgressCancelled Then Exit Sub
+                        If PomocneFunkcie.ProgressCancelled Then Exit Sub
                         With novéDoklady(i)
                             ' The flag is switched off only for this assignment and restored
                             ' in Finally, even if the setter throws.
@@ -568,7 +568,7 @@ colPD.OrderBy(Function(x) x.Datum).
                         End With
                     Next
 
-                    If Fw.Base.PomocneFunkcie.ProgressCancelled Then Exit Sub
+                    If PomocneFunkcie.ProgressCancelled Then Exit Sub
 
                     ' AktCislo becomes the highest number known for this type, including
                     ' numbers of records outside the set. The set is never empty here, because
@@ -587,7 +587,7 @@ colPD.OrderBy(Function(x) x.Datum).
         Finally
             ' Runs on success, cancel and exception alike: the cancel flag is cleared and the
             ' closing -3 progress event is always raised.
-            Fw.Base.PomocneFunkcie.ProgressCancelled = False
+            PomocneFunkcie.ProgressCancelled = False
             RaiseEvent Priebeh(String.Empty, String.Empty, String.Empty, -3, False, False)
         End Try
 
@@ -813,8 +813,8 @@ colPD.OrderBy(Function(x) x.Datum).
                     End If
                     o.CisloDokladu = noveCislo
                     uow.CommitChanges()
-                    If Fw.Base.PomocneFunkcie.ProgressCancelled Then
-                        Fw.Base.PomocneFunkcie.ProgressCancelled = False
+                    If PomocneFunkcie.ProgressCancelled Then
+                        PomocneFunkcie.ProgressCancelled = False
                         Exit For
                     End If
                     i += 1
@@ -927,8 +927,8 @@ colPD.OrderBy(Function(x) x.Datum).
                     Next
 
                     uow.CommitChanges()
-                    If Fw.Base.PomocneFunkcie.ProgressCancelled Then
-                        Fw.Base.PomocneFunkcie.ProgressCancelled = False
+                    If PomocneFunkcie.ProgressCancelled Then
+                        PomocneFunkcie.ProgressCancelled = False
                         Exit For
                     End If
                     i += 1
