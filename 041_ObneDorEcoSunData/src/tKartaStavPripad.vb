@@ -167,7 +167,7 @@ Partial Public Class tKartaStavPripad
             ' A separate unit of work is used, so the status change is committed on its own after
             ' this object is saved.
             Using uowNew = New UnitOfWorkEcoSun(oAplikaciaData)
-                Dim lPripad = uowNew.GetObjectByOid(Pripad)
+                Dim lPripad = uowNew.GetObjectByOid(Of tPripad)(Pripad)
                 Dim lPripadOid = Pripad.Oid
                 Dim lsucetPrijem = (From s In New XPQuery(Of tKartaStavPripad)(uowNew)
                                     Where s.Pripad.Oid = lPripad.Oid AndAlso s.Karta.Sklad.Zapozickovy
