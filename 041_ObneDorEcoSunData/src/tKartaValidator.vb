@@ -204,7 +204,7 @@ Partial Public Class tKartaValidator
 
 									Dim existujuce = From k In New DevExpress.Xpo.XPQuery(Of tKarta)(uowNew)
 														Where k.Katalog.Oid = xKarta.Katalog.Oid AndAlso k.Sklad.Oid = xKarta.Sklad.Oid
-														Select New pg(Of Guid)(k.Oid)
+														Select New With {k.Oid}
 
 									' Only the first match is used; at most one card per warehouse
 									' and catalog item is expected in the other year.
@@ -243,7 +243,7 @@ Partial Public Class tKartaValidator
 
 									Dim existujuce = From k In New DevExpress.Xpo.XPQuery(Of tKarta)(uowNew)
 														Where k.Katalog.Oid = xKarta.Katalog.Oid AndAlso k.Sklad.Oid = xKarta.Sklad.Oid
-														Select New pg(Of Guid)(k.Oid)
+														Select New With {k.Oid}
 
 									Dim objEx = existujuce.FirstOrDefault
 									If objEx IsNot Nothing AndAlso objEx.Oid <> Guid.Empty Then

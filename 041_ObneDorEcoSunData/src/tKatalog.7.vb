@@ -23,13 +23,13 @@ Partial Public Class tKatalog
         End If
 
         If propertyName = "Nazov" Then
-            RaiseEvent VypisInfoZmenaNazvu()
+            VypisInfoZmenaNazvu?.Invoke()
         End If
 
         'Uprava 07.10.2024
         If propertyName = "Cislo" Then
 
-            RaiseEvent VypisInfoZmenaNazvu()
+            VypisInfoZmenaNazvu?.Invoke()
             ' Each assignment runs this same branch on the variant, so its name info and GTIN
             ' update too.
             For Each var As tKatalog In Varianty
