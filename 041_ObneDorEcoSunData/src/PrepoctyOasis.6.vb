@@ -65,6 +65,23 @@ Partial Public Class PrepoctyOasis
         RaiseEvent Priebeh(String.Empty, String.Empty, String.Empty, -3, False, False)
     End Sub
 
+    ''' <summary>
+    ''' Written from the caller (PrepocetPoslednejNakupnejCeny): the newest purchase line of every stock card in the
+    ''' year's unit of work (receipts PE and the movement codes 151/152 that tKarta.DajPoslednyPolCore2 counts as
+    ''' purchases) goes into the dictionary, unless a newer one from another year is already there.
+    ''' </summary>
+    Private Sub NastavPoslednePolozkyPreSkladovuKartu(dicKaPosNakupnaCena As Dictionary(Of Guid, tPolFS), uowRoka As UnitOfWorkEcoSun)
+        Dim nakupy As List(Of tPolFS) = New XPQuery(Of tPolFS)(uowRoka).Where(Function(p) p.SkladKarta IsNot Nothing AndAlso
+                                                                            (p.DokladFS.Tpoh = eTpoh.PE OrElse p.DokladFS.Typ.TypPohybu.Kod = 151 OrElse p.DokladFS.Typ.TypPohybu.Kod = 152)).ToList()
+        For Each skupina In nakupy.GroupBy(Function(p) p.SkladKarta.Oid)
+            Dim posledna As tPolFS = skupina.OrderByDescending(Function(p) p.DokladFS.Datum).First()
+            Dim doterajsia As tPolFS = Nothing
+            If Not dicKaPosNakupnaCena.TryGetValue(skupina.Key, doterajsia) OrElse posledna.DokladFS.Datum > doterajsia.DokladFS.Datum Then
+                dicKaPosNakupnaCena(skupina.Key) = posledna
+            End If
+        Next
+    End Sub
+
 
     ''' <summary>
     ''' Prepocet stavov na kartach daneho skladu cez saldo_id 

@@ -1177,6 +1177,20 @@ Partial Public Class tDokladOPF
     ''' undelivered rest. Example: ordered 10 and delivered 7 add 3. The question is asked only
     ''' when the document has linked invoices or delivery notes.
     ''' </summary>
+    ''' <summary>
+    ''' Written from the callers (PrepocetVybavenosti, OnSaved): the delivered quantities of each order line are summed
+    ''' again from the document lines made from it (tPolFS.PolozkaOPF holds the order line's Oid), pending ones of this
+    ''' unit of work included. Corrections and deliveries from the opening state are kept as they are.
+    ''' </summary>
+    Private Sub PrepocetVybavenostizFS()
+        For Each pol As tPolOPF In Polozky
+            Dim polOid As Guid = pol.Oid
+            Dim dodania As List(Of tPolFS) = New XPQuery(Of tPolFS)(Uow, True).Where(Function(p) p.PolozkaOPF = polOid).ToList()
+            pol.Dodane = dodania.Sum(Function(p) p.Prijem + p.Vydaj)
+            pol.Dodane_mj = dodania.Sum(Function(p) p.Prijem_mj + p.Vydaj_mj)
+        Next
+    End Sub
+
     Private Sub VybavOBRAREL()
         If AplikaciaDataEcoSun.Nastavenia.GlobalOasis.OtazkaObjdVybavitKorekciou AndAlso TypeOf Me Is tDokladODPFV AndAlso DokladyFS.Count > 0 Then
             If Info.Yn("Všetky položky objednávky došlej vybaviť korekciou?") Then
