@@ -837,7 +837,7 @@ Partial Public MustInherit Class GeneratorDavky
     ''' </summary>
     Public Shared Sub KorekciaRozdieluDPH(kontacie As XPCollectionSun(Of tKontacia), DphPolozky As XPCollectionSun)
 
-        Dim kontacieSP As List(Of tKontacia) = (From k In kontacie Where k.TypKontacie.[In](eTypKontacie.DPH, eTypKontacie.KorekciaDPH) Or k.KratenieAleboKoeficientDph = True Select k).ToList
+        Dim kontacieSP As List(Of tKontacia) = (From k In kontacie Where (k.TypKontacie = eTypKontacie.DPH Or k.TypKontacie = eTypKontacie.KorekciaDPH) Or k.KratenieAleboKoeficientDph = True Select k).ToList
 
         Dim rozdiel = kontacieSP.Sum(Function(x) x.MaDat - x.Dal) - (From x As tDph In DphPolozky Select x).Sum(Function(x) x.DphVykaz)
 

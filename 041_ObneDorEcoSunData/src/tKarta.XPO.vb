@@ -438,7 +438,7 @@ Partial Public Class tKarta : Inherits XpoEcoSunStav : Implements IOasisCeny
             ' The setting is a semicolon-separated list of warehouse numbers. When the setting is
             ' Nothing, the whole chain gives Nothing and the property returns 0.
             Dim evk As List(Of String) = Uow.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.SkladyPreZobrazenieStavuVGride?.Split(";"c).ToList
-            If LinqToDB.Common.Tools.IsNullOrEmpty(evk) Then Return Nothing
+            If evk Is Nothing OrElse evk.Count = 0 Then Return Nothing
             ' This sums Stav over the cards of the same catalog item in every listed warehouse,
             ' not just this card's warehouse.
             Return CDec((From s As tKarta In New XPQuery(Of tKarta)(Uow)
@@ -462,7 +462,7 @@ Partial Public Class tKarta : Inherits XpoEcoSunStav : Implements IOasisCeny
             If evc IsNot Nothing Then evm.AddRange(evc)
             ' A repeated number does no harm, because it only feeds the Contains filter.
             If ss.IsNotEmpty Then evm.Add(ss)
-            If LinqToDB.Common.Tools.IsNullOrEmpty(evm) Then Return Nothing
+            If evm Is Nothing OrElse evm.Count = 0 Then Return Nothing
             Return CDec((From s As tKarta In New XPQuery(Of tKarta)(Uow)
                         Where s.Katalog Is Me.Katalog AndAlso evm.Contains(s.Sklad.Cislo)
                         Select s.Stav).Sum)
