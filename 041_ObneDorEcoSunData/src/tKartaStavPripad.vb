@@ -241,6 +241,31 @@ Partial Public Class tKartaStavPripad
     End Function
 
     ''' <summary>
+    ''' Written from the caller (VypocitajZapozickyWelsalio): the case's loan movements up to doDatumu in date order run
+    ''' through UplatniPohybZapozicky against the open balances. The opening state comes first as a balance of its own
+    ''' (document number 0, at the year's start, rate TagNum1); then every delivery-note line of this card and case: a
+    ''' receipt to the case is a loan (+), an issue a return (-), with the line's movement code and TagNum1 as its rate.
+    ''' </summary>
+    Private Sub SpracujPohybyZapoziciekWelsalio(doDatumu As Date, zostatky As List(Of ZostatokZapozicky), zapisVratenie As Action(Of ZostatokZapozicky, Decimal, PohybZapozicky))
+        Dim prebytokVrateni As Decimal = 0D
+        If Stav00 > 0 Then
+            Dim pociatok As New PohybZapozicky With {.Datum = Uow.AplikaciaData.ROT.AppRok.RokuZaciatok.Date, .Kusy = Stav00, .Percento = TagNum1}
+            zostatky.Add(New ZostatokZapozicky With {.Pohyb = pociatok, .Kusy = Stav00, .Percento = TagNum1})
+        End If
+
+        Dim kartaOid As Guid = Karta.Oid
+        Dim pripadOid As Guid = Pripad.Oid
+        Dim doDna As Date = doDatumu.Date.AddDays(1)
+        Dim polozky As List(Of tPolFS) = New XPQuery(Of tPolFS)(Uow).Where(Function(p) p.SkladKarta.Oid = kartaOid AndAlso p.Zakazka.Oid = pripadOid AndAlso
+                                                                             p.DokladFS.DL AndAlso p.DokladFS.Datum < doDna).ToList()
+        For Each pol As tPolFS In polozky.OrderBy(Function(p) p.DokladFS.Datum)
+            Dim pohyb As New PohybZapozicky With {.Datum = pol.DokladFS.Datum, .CisloDokladu = pol.DokladFS.Cislo, .Kusy = pol.Prijem_mj - pol.Vydaj_mj,
+                                                  .KodPohybu = pol.DokladFS.Typ.TypPohybu.Kod, .Percento = pol.TagNum1}
+            UplatniPohybZapozicky(pohyb, zostatky, prebytokVrateni, zapisVratenie)
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Uplatní pohyb (výdaj/vrátenie) voči zoznamu zostatkov.
     ''' Pri vrátení zavolá zapisVratenie pre každý použitý zostatok.
     ''' </summary>
