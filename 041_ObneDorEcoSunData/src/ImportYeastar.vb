@@ -536,7 +536,7 @@ Public Class ImportYeastar
         hovor.SooLine = NormalizujExterneCislo(hovor.SooLine)
 
         ' Only ANSWERED (any case) counts as handled. Every other disposition is unhandled.
-        hovor.Typ = CType(If(zaznam.Disposition.ToUpper() = "ANSWERED", eTypHovoru.Vybavaný, eTypHovoru.Nevybavenny), eTypHovoru)
+        hovor.Typ = CType(If(zaznam.Disposition.ToUpper() = "ANSWERED", eTypHovoru.Prijaté, eTypHovoru.Zmeškané), eTypHovoru)
 
     End Sub
 

@@ -107,7 +107,7 @@ Partial Public MustInherit Class tDoklad
                         ' Items created from this same document are left out of the sums, so
                         ' its stored amount is not counted against it. Credit notes and orders
                         ' skip this filter.
-                        op = CriteriaOperator.Parse($"{NameOf(tPol.OidZdroj)}<>? ", doklad.Oid)
+                        op = CriteriaOperator.Parse($"{NameOf(tSaldo.OidZdroj)}<>? ", doklad.Oid)
                         opVE = CriteriaOperator.And(opVE, op)
                         opVApredsplat = CriteriaOperator.And(opVApredsplat, op)
                     End If
@@ -120,7 +120,7 @@ Partial Public MustInherit Class tDoklad
 
                 'Pre VE a OBJ - pohľadávky po splatnosti
                 SumaPohl = 0
-                SumaPohl = CType(doklad.Uow.Evaluate(Of tSaldoPol)(CriteriaOperator.Parse($"Sum({NameOf(tPol.Rozdiel)})"), opSaldoPol), Decimal)
+                SumaPohl = CType(doklad.Uow.Evaluate(Of tSaldoPol)(CriteriaOperator.Parse($"Sum({NameOf(tSaldoPol.Rozdiel)})"), opSaldoPol), Decimal)
                 Dim sumaObjednavky As Decimal
                 sumaObjednavky = 0
                 If ObjednavkyAPohladavky Then
@@ -133,7 +133,7 @@ Partial Public MustInherit Class tDoklad
                 ' on, this is the figure compared against maxPrekrocenyKredit, and the advance
                 ' modes below may reduce it.
                 SumaVE = SumaPohl + sumaObjednavky
-                If objKreditNevysporiadaneZalohy <> eKreditObmedzenieNevysporiadaneZalohy.NetykaSaNevysporiadaneZalohy Then
+                If objKreditNevysporiadaneZalohy <> eKreditObmedzenieNevysporiadaneZalohy.Neuvazovat Then
                     Dim sumaZal As Decimal
                     sumaZal = 0
                     Dim doklady As List(Of tDokladODPFV)

@@ -349,7 +349,7 @@ Partial Public MustInherit Class tDoklad
 
         ' Any setting value not listed here leaves the items unchanged.
         Select Case AplikaciaDataEcoSun.Nastavenia.GlobalOasis.ZakazkyNaPolozkachN
-            Case eZakazkyNaPolozkach.naHlavickach
+            Case eZakazkyNaPolozkach.naHlavickachDokladov
 
             Case eZakazkyNaPolozkach.naPolozkachDoslychDokladovInakNaHlavickach
                 If Me.Tpoh = eTpoh.PE OrElse Me.Tpoh = eTpoh.OV_PFD Then Return

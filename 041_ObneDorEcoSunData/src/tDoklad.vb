@@ -545,7 +545,7 @@ Partial Public MustInherit Class tDoklad
                 If Organizacia IsNot Nothing Then
                     ' A partner setting other than PodlaTypuDokladu overrides the type's default.
                     ' Values not listed in the Select keep the type's default.
-                    If Organizacia.DphVypocet <> eDphVypocetOP.PodlaTypuDokladu Then
+                    If Organizacia.DphVypocet <> eDphVypocetOP.Podľa_typu_dokladu Then
                         Select Case Organizacia.DphVypocet
                             Case eDphVypocetOP.Zdola
                                 DphVypocet = eDphVypocet.Zdola
