@@ -311,6 +311,19 @@ Partial Public MustInherit Class tPol
         End Get
     End Property
 
+    ''' <summary>
+    ''' Written from its users (MarzaFAzANcON, PercentoMarzeFAzANcON): the current purchase price with procurement costs,
+    ''' the card's own in an unbound warehouse, otherwise the catalogue item's (as the MarzaVociNakupuON aliases read it).
+    ''' </summary>
+    <NonPersistent()>
+    Public ReadOnly Property AktualnaNakupnaCenaON As Decimal
+        Get
+            If SkladKarta Is Nothing Then Return 0D
+            If SkladKarta.Sklad IsNot Nothing AndAlso SkladKarta.Sklad.Neviazany Then Return SkladKarta.CenaNakupBezDphOn
+            Return If(Katalog Is Nothing, 0D, Katalog.CenaNakupBezDphOn)
+        End Get
+    End Property
+
     <NonPersistent(), GroupField("Ceny a zľavy|Aktuálne ceny"), ShowInGrid(InGrid.Allway), OpravnenieStlpca("VidietMarzu"),
     DXDisplayName(GetType(tPolFS), "EcoSunDataRes", "MarzaFAzANcON", "Marža FA voči aktuálnej nákupnej cene s ON celkom")>
     Public ReadOnly Property MarzaFAzANcON() As Decimal ' predajojný doklad
