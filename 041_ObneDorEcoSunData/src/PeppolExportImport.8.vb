@@ -139,10 +139,10 @@ Partial Friend NotInheritable Class PeppolExportImport
         Dim zoradenePolozky As List(Of tPol) = polozky.OrderBy(Function(pol) pol.iPoradieRiadku).ToList
 
         Select Case ParametreExportVolitelnePolia.InformacnePolozky
-            Case ePeppolExportInformacnychPoloziek.NulovaPolozka
+            Case Peppol.ePeppolExportInformacnychPoloziek.NulovaPolozka
                 Return zoradenePolozky
 
-            Case ePeppolExportInformacnychPoloziek.Neexportovat, ePeppolExportInformacnychPoloziek.PoznamkaHlavicky
+            Case Peppol.ePeppolExportInformacnychPoloziek.Neexportovat, Peppol.ePeppolExportInformacnychPoloziek.PoznamkaHlavicky
                 Return zoradenePolozky.Where(Function(pol) Not JePeppolInformacnaPolozka(pol)).ToList
 
             Case Else

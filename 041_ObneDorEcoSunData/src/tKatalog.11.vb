@@ -285,8 +285,8 @@ Partial Public Class tKatalog
             If Uow.IsObjectsSaving Then Return Nothing
             ' Picks the cheapest item by CenaDph from purchase price lists not marked invalid.
             Return New XPQuery(Of tCennikPolozka)(Uow) _
-                    .Where(Function(p) p.Cennik.Typ = eTypCennika.NakupnyCennik _
-                                        AndAlso p.Cennik.Platnost <> eCennikPlatnost.Neplatny _
+                    .Where(Function(p) p.Cennik.Typ = tCennik.eTypCennika.Nakupny _
+                                        AndAlso p.Cennik.Platnost <> tCennik.ePlatnost.Neplatný _
                                         AndAlso p.Katalog Is Me
                            ) _
                     .OrderBy(Function(p) p.CenaDph) _
