@@ -170,15 +170,15 @@ Partial Public Class tPenaznyDennik
         If NieJeDPH() Then Exit Sub
 
         Select Case PredkontaciaJU?.DphSadzba?.TypDph
-            Case eDphTyp.Bez_DPH
+            Case eDphTyp.Nulová
                 TypDPH = eHladinaDPH.Nulová
-            Case eDphTyp.DPH20
+            Case eDphTyp.Znížená
                 If PredkontaciaJU.DphSadzba.Uroven = eDphUroven.Prvá Then
                     TypDPH = eHladinaDPH.Znížená
                 Else
                     TypDPH = eHladinaDPH.Znížená2
                 End If
-            Case eDphTyp.DPH23
+            Case eDphTyp.Základná
                 TypDPH = eHladinaDPH.Základná
         End Select
 
