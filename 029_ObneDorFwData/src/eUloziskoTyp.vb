@@ -5,4 +5,6 @@
 Public Enum eUloziskoTyp
     DB = 0
     Adresar = 1
+    ' Further names other files use; each has a value of its own (none of the cases above).
+    <Global.System.ComponentModel.Browsable(False)> PrilohyAdresar = 1000
 End Enum

@@ -14,4 +14,9 @@ Public Enum enumTypMenuZaznam
     Dashboard = BI_Dash
     Report = BI_Report
     excel = BI_Excel
+    ' Further names other files use for the same menu records (aliases, so no further record is made).
+    ExcelPivot = BI_ExcelPivot
+    NativePivot = BI_Pivot
+    Pivot = BI_Pivot
+    SimpleReport = BI_Report
 End Enum

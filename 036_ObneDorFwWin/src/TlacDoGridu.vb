@@ -15,6 +15,16 @@ Public Class TlacDoGridu
         Obchodne_nakupPoDokladoch = 5
         <ComponentModel.Description("Vymazané záznamy")>
         VymazaneZaznamy = 9999
+        ' Further names other files use; each has a value of its own (none of the cases above).
+        <Global.System.ComponentModel.Browsable(False)> NepohyblivaZasoba = 1000
+        <Global.System.ComponentModel.Browsable(False)> KartaPohybyPO = 1001
+        <Global.System.ComponentModel.Browsable(False)> KartaPohybyPD = 1002
+        <Global.System.ComponentModel.Browsable(False)> KartaPohybyDO = 1003
+        <Global.System.ComponentModel.Browsable(False)> KartaPohybyDD = 1004
+        <Global.System.ComponentModel.Browsable(False)> PrehladStavULimit = 1005
+        <Global.System.ComponentModel.Browsable(False)> PrehladStavULimitOPlneniPoDatumoch = 1006
+        <Global.System.ComponentModel.Browsable(False)> PrehladStavKvoKopie = 1007
+        <Global.System.ComponentModel.Browsable(False)> PrehladStavKvoKopieOPlneniPoDatumoch = 1008
     End Enum
 
 #Region "public ..."
