@@ -262,9 +262,9 @@ Partial Public MustInherit Class tDokladFS
                         Else
                             uowRocnik = DatoveFunkcieEcosun.VytvorUOWPodlaRoka(oAplikaciaData, CInt(RokPovoduDobropisu), eAplikaciaTyp.Ecosun, "1")
                         End If
-                        ret = CType(uowRocnik.FindObject(Me.GetType(), CriteriaOperator.Parse($"{NameOf(CisloKV)} = ? ", CisloPovodnejFANum)), tDokladFS)
+                        ret = CType(uowRocnik.FindObject(Me.GetType(), CriteriaOperator.Parse($"{NameOf(tDokladPEVE.CisloKV)} = ? ", CisloPovodnejFANum)), tDokladFS)
                     Else
-                        ret = CType(Uow.FindObject(Me.GetType(), CriteriaOperator.Parse($"{NameOf(CisloKV)} = ? ", CisloPovodnejFANum)), tDokladFS)
+                        ret = CType(Uow.FindObject(Me.GetType(), CriteriaOperator.Parse($"{NameOf(tDokladPEVE.CisloKV)} = ? ", CisloPovodnejFANum)), tDokladFS)
                     End If
                 End If
 
