@@ -475,7 +475,7 @@ Partial Public MustInherit Class tPol
             If Not BeziPrepocetPohybu Then
                 BeziPrepocetPohybu = True
                 If Not Me.MJPV Is Nothing Then
-                    If Me.MJPV.Typ = eTypMJPV.MJ Then
+                    If Me.MJPV.Typ = eTypMJ.MJ Then
                         If Me.MJPV.ZadavatObeMJ Then
                             If Me.DokladFenrevelShop.TpohPrijem Then
                                 Me.Prijem = Me.MJPV.PrepocitajMJ(Prijem_mj, True)
