@@ -148,7 +148,7 @@ Partial Public MustInherit Class tDoklad
                         sumaZal = sumaZal + zalohovyDoklad.Uhrady.Select(Function(u) u.Uhrada).Sum
                         For Each dfs As tDokladOPF2FS In zalohovyDoklad.DokladyFS
                             Dim vpd As tDokladVE
-                            vpd = dokladyVI.Where(Function(d) d.Oid = dfs.DokladVE?.Oid).FirstOrDefault
+                            vpd = dokladyVI.Where(Function(d) d.Oid = dfs.DokladFS?.Oid).FirstOrDefault
                             If Not vpd Is Nothing Then
                                 sumaZal = sumaZal - vpd.Celkom
                             End If

@@ -62,7 +62,7 @@ Partial Public MustInherit Class tDokladFS
     End Function
 
     Public Function ObjUzVybrana(obj As tDokladOPF) As Boolean
-        Return (Objednavky.NajdiObjekt(CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tObjednavkaPre.Objednavka)), obj)) IsNot Nothing)
+        Return (Objednavky.NajdiObjekt(CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tDokladOPF2FS.Objednavka)), obj)) IsNot Nothing)
     End Function
 
     Public Sub ZmenPoradieRiadkuNaPolozkach()
@@ -423,7 +423,7 @@ Partial Public MustInherit Class tDokladFS
                 Continue For
             End If
             zakaznickaKartaTypSkupina = (From sku In ZakaznickaKarta.Typ.Skupiny.OfType(Of tZakaznickaKartaTypSkupina)().Where(
-                    Function(sku) sku.KartaSkupina Is pol.SkladKarta.Katalog.KartaSkupina
+                    Function(sku) sku.SkupinaOid = If(pol.SkladKarta.Katalog.KartaSkupina Is Nothing, Guid.Empty, pol.SkladKarta.Katalog.KartaSkupina.Oid)
                     ) Select sku).FirstOrDefault
             If zakaznickaKartaTypSkupina Is Nothing Then
                 Continue For
@@ -447,7 +447,7 @@ Partial Public MustInherit Class tDokladFS
                 Continue For
             End If
             zakaznickaKartaTypSkupina = (From sku In ZakaznickaKarta.Typ.Skupiny.OfType(Of tZakaznickaKartaTypSkupina)().Where(
-                    Function(sku) sku.KartaSkupina Is pol.SkladKarta.Katalog.KartaSkupina
+                    Function(sku) sku.SkupinaOid = If(pol.SkladKarta.Katalog.KartaSkupina Is Nothing, Guid.Empty, pol.SkladKarta.Katalog.KartaSkupina.Oid)
                     ) Select sku).FirstOrDefault
             If zakaznickaKartaTypSkupina Is Nothing Then
                 Continue For
