@@ -753,7 +753,7 @@ Public Class tDokladODPFV
 			' Some undeliverable items with some deliverable ones give ČiastočneUplne. Only
 			' undeliverable items give Neúplne, and only deliverable ones give Uplne.
 			If NeDodaneVsetkey > 0 Then
-				AkoSaDaVybavitObjednavka = If(CastoneDodana > 0, eMozneVybavit.ČiastočneUplne, eMozneVybavit.Neúplne)
+				AkoSaDaVybavitObjednavka = If(CastoneDodana > 0, eMozneVybavit.Ciastocne, eMozneVybavit.Nic)
 			ElseIf CastoneDodana > 0 Then
 				AkoSaDaVybavitObjednavka = eMozneVybavit.Uplne
 			End If

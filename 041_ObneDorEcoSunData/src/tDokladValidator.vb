@@ -636,7 +636,7 @@ Public Class tDokladValidator
                             Return False
                         End If
                     End With
-                    If lFa.Typ.ZaokruhlenieDokladu <> eZaokruhlovanieDokladu.Na_0_01 Then
+                    If lFa.Typ.ZaokruhlenieDokladu <> eSposobZaokruhleniaDokladu.ZaokrúhliťNaStotiny Then
                         TypChyby = ErrorType.Critical
                         Sprava = "Doklad 202 musí mať nastavené zaokrúhľovanie dokladu na stotiny"
                         Return False
