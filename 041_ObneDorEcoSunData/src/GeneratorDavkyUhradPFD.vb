@@ -15,8 +15,8 @@ Public Class GeneratorDavkyUhradPFD
     ' joins it.
     QVsetkyDoklady = From uhrada In New XPQuery(Of tSaldoPol)(uow)
                      Where uhrada.ZauctUhr = False _
-                           AndAlso uhrada.Typ = eSaldoPol.UhrPFD _
-                           AndAlso uhrada.Saldo.Typ = eSaldo.SalPFD
+                           AndAlso uhrada.Typ = eSaldoPolTyp.Úhrada _
+                           AndAlso uhrada.Saldo.Typ = eTypNorritec.PredfaktúryZáväzky
 
     ' Keeps a payment if it is marked itself or its saldo's source tDokladOVPFD is marked; other
     ' ranges keep all.

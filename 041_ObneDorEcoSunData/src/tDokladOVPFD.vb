@@ -303,7 +303,7 @@ Public Class tDokladOVPFD
 
             'ZORADENIE POLIEK
             Dim lSorting As New DevExpress.Xpo.SortingCollection()
-            lSorting.Add(New DevExpress.Xpo.SortProperty(NameOf(tPol.iPoradieRiadku)))
+            lSorting.Add(New DevExpress.Xpo.SortProperty(NameOf(tPol.iPoradieRiadku), DevExpress.Xpo.DB.SortingDirection.Ascending))
 
             ' The source lines are read in PoradieRiadku order, so the new lines follow the source
             ' order.
@@ -492,7 +492,7 @@ Public Class tDokladOVPFD
 
         'ZORADENIE POLIEK
         Dim lSorting As New DevExpress.Xpo.SortingCollection()
-        lSorting.Add(New DevExpress.Xpo.SortProperty(NameOf(tPol.iPoradieRiadku)))
+        lSorting.Add(New DevExpress.Xpo.SortProperty(NameOf(tPol.iPoradieRiadku), DevExpress.Xpo.DB.SortingDirection.Ascending))
 
         ObjDosla.Polozky.Sorting = lSorting
         For Each lzPolOBJ As tPolOPF In ObjDosla.Polozky
@@ -970,7 +970,7 @@ Public Class tDokladOVPFD
 
         'ZORADENIE POLIEK
         Dim lSorting As New DevExpress.Xpo.SortingCollection()
-        lSorting.Add(New DevExpress.Xpo.SortProperty(NameOf(tPol.iPoradieRiadku)))
+        lSorting.Add(New DevExpress.Xpo.SortProperty(NameOf(tPol.iPoradieRiadku), DevExpress.Xpo.DB.SortingDirection.Ascending))
 
         CenovaPonuka.Polozky.Sorting = lSorting
         For Each lzPolPonuka As tPolCPCD In CenovaPonuka.Polozky
