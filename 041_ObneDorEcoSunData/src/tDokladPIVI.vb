@@ -336,7 +336,7 @@ Public Class tDokladPIVI : Inherits tDokladFS
                 If Me.PrepocetCienVyrobnejVydajky = ePrepocetCienVyrobnejVydajky.Neprebieha Or Me.PrepocetCienVyrobnejVydajky = ePrepocetCienVyrobnejVydajky.Všetky Or (Me.PrepocetCienVyrobnejVydajky = ePrepocetCienVyrobnejVydajky.IbaNulové And PolPrijem.CenaBezDph = 0) Then
                     VytvorPolozkyVydajzVyroby(ProtiDok, NapVymaz, sumaCenaBezDph, sumaCenaDph, PolPrijem)
                     If PolPrijem.DokladFS.Typ.AkaCena = eAkaCenaTyp.Kalkulačná Then
-                        PolPrijem.CenaBezDph = PolPrijem.SkladKarta(PolPrijem.Prijem_mj)
+                        PolPrijem.CenaBezDph = PolPrijem.SkladKarta.VyrobokCena(PolPrijem.Prijem_mj)
                     ElseIf Me.PrepocetCienVyrobnejVydajky <> ePrepocetCienVyrobnejVydajky.Neprebieha Then
                         PolPrijem.CenaBezDph = DajPlatnuCenu(PolPrijem.SkladKarta)
                     End If
