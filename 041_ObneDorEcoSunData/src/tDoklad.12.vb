@@ -254,6 +254,15 @@ Partial Public MustInherit Class tDoklad
         End If
         Return VS
     End Function
+
+    ''' <summary>
+    ''' Written from its caller (VytvorVS): the digits of the text only, as a variable symbol may hold nothing else;
+    ''' "FA-2024/0012" gives "20240012".
+    ''' </summary>
+    Private Shared Function ToNumericOnly(text As String) As String
+        If text Is Nothing Then Return String.Empty
+        Return New String(text.Where(Function(c) Char.IsDigit(c)).ToArray())
+    End Function
     ''' <summary> Nastavi organizaciu bez okamzitej zmeny DokladTypu </summary>
     ''' <param name="organizacia">Organizácia dokladu. </param>
     Public Sub NastavOrganizaciuBezZmenyTypu(organizacia As tOrganizacia)

@@ -529,7 +529,7 @@ Partial Public Class tKatalog
     ''' the member suffix, which has to be one of 00 through 12 for a matching property to exist.
     ''' </summary>
     Public Function PriemernaCenaZaObdobie(obdobie As Integer) As Decimal
-        Return Me.GetMemberValue("CenaPriem" + DatoveFunkcieEcosun.DajObdobieString(obdobie))
+        Return Me.GetMemberValue("CenaPriem" + Right("00" & obdobie.ToString, 2))
     End Function
 #End Region
 
