@@ -1177,6 +1177,20 @@ Partial Public Class tDokladOPF
     ''' undelivered rest. Example: ordered 10 and delivered 7 add 3. The question is asked only
     ''' when the document has linked invoices or delivery notes.
     ''' </summary>
+    ''' <summary>
+    ''' Written from the callers (PrepocetVybavenosti, OnSaved): the delivered quantities of each order line are summed
+    ''' again from the document lines made from it (tPolFS.PolozkaOPF holds the order line's Oid), pending ones of this
+    ''' unit of work included. Corrections and deliveries from the opening state are kept as they are.
+    ''' </summary>
+    Private Sub PrepocetVybavenostizFS()
+        For Each pol As tPolOPF In Polozky
+            Dim polOid As Guid = pol.Oid
+            Dim dodania As List(Of tPolFS) = New XPQuery(Of tPolFS)(Uow, True).Where(Function(p) p.PolozkaOPF = polOid).ToList()
+            pol.Dodane = dodania.Sum(Function(p) p.Prijem + p.Vydaj)
+            pol.Dodane_mj = dodania.Sum(Function(p) p.Prijem_mj + p.Vydaj_mj)
+        Next
+    End Sub
+
     Private Sub VybavOBRAREL()
         If AplikaciaDataEcoSun.Nastavenia.GlobalOasis.OtazkaObjdVybavitKorekciou AndAlso TypeOf Me Is tDokladODPFV AndAlso DokladyFS.Count > 0 Then
             If Info.Yn("Všetky položky objednávky došlej vybaviť korekciou?") Then
@@ -1509,11 +1523,11 @@ Partial Public Class tDokladOPF
             If DoKombinovaneho Then
                 Polozky.Filter() = Nothing
             Else
-                obalyZaklad = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.SpoluBezDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tPolOPF.Katalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
-                obalyCelkom = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.SpoluDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tPolOPF.Katalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
+                obalyZaklad = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.SpoluBezDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tKatalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
+                obalyCelkom = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.SpoluDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tKatalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
 
-                obalyCmzaklad = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.CmSpoluBezDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tPolOPF.Katalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
-                obalyCmcelkom = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.CmSpoluDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tPolOPF.Katalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
+                obalyCmzaklad = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.CmSpoluBezDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tKatalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
+                obalyCmcelkom = CType(Session.Evaluate(GetType(tPolOPF), CriteriaOperator.Parse($"Sum({NameOf(tPolOPF.CmSpoluDPH)})"), CriteriaOperator.Parse($"{NameOf(tPolOPF.Katalog)}.{NameOf(tKatalog.Charakter)}=? And {NameOf(tPolOPF.DokladOPF)}=?", eCharakterKarty.Obal, Oid)), Decimal)
             End If
 
             If _SumarPreTlac Is Nothing Then

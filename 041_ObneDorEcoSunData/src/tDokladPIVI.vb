@@ -182,7 +182,7 @@ Public Class tDokladPIVI : Inherits tDokladFS
             VstupneDoklady = VyrobnyPrikaz.Pohyby.OfType(Of tDokladFS)().Select(Function(dok) dok).ToList()
         ElseIf PredHV AndAlso PrijemHV = False Then
             VstupneDoklady = VyrobnyPrikazPred.Pohyby.OfType(Of tDokladFS)().Select(Function(dok) dok).ToList()
-        ElseIf IsNotEmpty(CisloOP) Then
+        ElseIf ExtensionsString.IsNotEmpty(CisloOP) Then
 
             ' Without an order, documents sharing the same CisloOP form the set.
             VstupneDoklady = New XPQuery(Of tDokladFS)(Uow) _
@@ -336,7 +336,7 @@ Public Class tDokladPIVI : Inherits tDokladFS
                 If Me.PrepocetCienVyrobnejVydajky = ePrepocetCienVyrobnejVydajky.Neprebieha Or Me.PrepocetCienVyrobnejVydajky = ePrepocetCienVyrobnejVydajky.Všetky Or (Me.PrepocetCienVyrobnejVydajky = ePrepocetCienVyrobnejVydajky.IbaNulové And PolPrijem.CenaBezDph = 0) Then
                     VytvorPolozkyVydajzVyroby(ProtiDok, NapVymaz, sumaCenaBezDph, sumaCenaDph, PolPrijem)
                     If PolPrijem.DokladFS.Typ.AkaCena = eAkaCenaTyp.Kalkulačná Then
-                        PolPrijem.CenaBezDph = PolPrijem.SkladKarta(PolPrijem.Prijem_mj)
+                        PolPrijem.CenaBezDph = PolPrijem.SkladKarta.VyrobokCena(PolPrijem.Prijem_mj)
                     ElseIf Me.PrepocetCienVyrobnejVydajky <> ePrepocetCienVyrobnejVydajky.Neprebieha Then
                         PolPrijem.CenaBezDph = DajPlatnuCenu(PolPrijem.SkladKarta)
                     End If

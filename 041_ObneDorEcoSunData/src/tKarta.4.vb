@@ -1,5 +1,4 @@
 Imports ObneDor.Fw.Data
-Imports System.ComponentModel.DataAnnotations
 Imports System.ComponentModel
 Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
@@ -9,6 +8,10 @@ Partial Public Class tKarta
     Inherits XpoEcoSunStav
 
     Implements IOasisCeny
+
+    ' Rights (OpravnenieStlpca) the price columns are shown under.
+    Friend Const VidietPredajneCeny As String = "VidietPredajneCeny"
+    Friend Const VidietMarzuANDVidietPredajneCeny As String = "VidietMarzuANDVidietPredajneCeny"
 #Region "atributy"
 
     ''' <summary>

@@ -124,6 +124,12 @@ Partial Public Class tKartaValidator
 
 			Return True
 		End Function
+
+		''' <summary>A not deleted document line of the given kind stands on the card (as tKartaStavValidator checks it).</summary>
+		Private Shared Function ExistujePohyb(Of T)(karta As tKarta) As Boolean
+			Dim lPol As Object = karta.Uow.FindObject(GetType(T), CriteriaOperator.Parse("SkladKarta = ?", karta.Oid), True)
+			Return lPol IsNot Nothing AndAlso Not DirectCast(lPol, DevExpress.Xpo.PersistentBase).IsDeleted
+		End Function
 	End Class
 
 	Public Class ValidaciaSklad
@@ -198,7 +204,7 @@ Partial Public Class tKartaValidator
 
 									Dim existujuce = From k In New DevExpress.Xpo.XPQuery(Of tKarta)(uowNew)
 														Where k.Katalog.Oid = xKarta.Katalog.Oid AndAlso k.Sklad.Oid = xKarta.Sklad.Oid
-														Select New pg(Of Guid)(k.Oid)
+														Select New With {k.Oid}
 
 									' Only the first match is used; at most one card per warehouse
 									' and catalog item is expected in the other year.
@@ -237,7 +243,7 @@ Partial Public Class tKartaValidator
 
 									Dim existujuce = From k In New DevExpress.Xpo.XPQuery(Of tKarta)(uowNew)
 														Where k.Katalog.Oid = xKarta.Katalog.Oid AndAlso k.Sklad.Oid = xKarta.Sklad.Oid
-														Select New pg(Of Guid)(k.Oid)
+														Select New With {k.Oid}
 
 									Dim objEx = existujuce.FirstOrDefault
 									If objEx IsNot Nothing AndAlso objEx.Oid <> Guid.Empty Then
