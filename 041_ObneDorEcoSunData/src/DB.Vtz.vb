@@ -4,7 +4,6 @@ Imports DevExpress.Data.Filtering
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports System.ComponentModel
-Imports System.ComponentModel.DataAnnotations
 Imports System.Text.Json.Serialization
 Imports ObneDor.Fw.Win
 Imports DevExpress.XtraEditors

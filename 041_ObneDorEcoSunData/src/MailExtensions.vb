@@ -70,7 +70,7 @@ Public Class MailyMerge : Implements IDisposable
             If Not CestaDetail.Exists Then Return String.Empty
         End If
 
-        RichEditorMasterDetail.LoadDocument(CestaMaster.FullName, DocumentFormat.Rtf)
+        RichEditorMasterDetail.LoadDocument(CestaMaster.FullName, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
         RichEditorMasterDetail.Options.Fields.UseCurrentCultureDateTimeFormat = True
         RichEditorMasterDetail.Options.MailMerge.DataSource = KolekciaMaster
         RichEditorMasterDetail.Options.MailMerge.ViewMergedData = True
@@ -87,7 +87,7 @@ Public Class MailyMerge : Implements IDisposable
                 ' The detail template is loaded again each time the field is calculated. All
                 ' detail rows are merged in Joined mode into one document, which takes the place
                 ' of the variable in the master.
-                CalculateDetailDocument.LoadDocument(CestaDetail.FullName, DocumentFormat.Rtf)
+                CalculateDetailDocument.LoadDocument(CestaDetail.FullName, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
                 Dim options As DevExpress.XtraRichEdit.API.Native.MailMergeOptions = CalculateDetailDocument.Document.CreateMailMergeOptions
                 options.DataSource = KolekciaDetail
                 options.MergeMode = DevExpress.XtraRichEdit.API.Native.MergeMode.Joined
@@ -323,7 +323,7 @@ Public Class MailyMerge : Implements IDisposable
                 If Not CestaSab.Exists Then Return String.Empty
             End If
 
-            RichEditor.LoadDocument(CestaSab.FullName, DocumentFormat.Rtf)
+            RichEditor.LoadDocument(CestaSab.FullName, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
             RichEditor.Options.Fields.UseCurrentCultureDateTimeFormat = True
             If Kolekcia IsNot Nothing Then
                 RichEditor.Options.MailMerge.DataSource = Kolekcia
@@ -376,7 +376,7 @@ Public Class MailyMerge : Implements IDisposable
             CestaSab = New FileInfo(Path.Combine(AppData.Cesty.DefaultDir(Cesty.eTypDefault.AppDefDir, EnumDefDir.Sablony), SablonaRTFCesta))
             If Not CestaSab.Exists Then Return String.Empty
         End If
-        RichEditor.LoadDocument(CestaSab.FullName, DocumentFormat.Rtf)
+        RichEditor.LoadDocument(CestaSab.FullName, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
         RichEditor.Options.MailMerge.DataSource = Kolekcia
         RichEditor.Options.MailMerge.ViewMergedData = True
 
@@ -417,7 +417,7 @@ Public Class MailyMergeWeb
         End If
         OdkazNaUlohu = Odkaz
         RichEditor = New RichEditDocumentServer
-        RichEditor.LoadDocument(CestaSab.FullName, DocumentFormat.Rtf)
+        RichEditor.LoadDocument(CestaSab.FullName, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
         RichEditor.Options.MailMerge.DataSource = Kolekcia
         RichEditor.Options.MailMerge.ViewMergedData = True
 
@@ -440,7 +440,7 @@ Public Class MailyMergeWeb
         OdkazNaLokalnyLink = OdkazLokalny
         OdkazNaVerejnyLink = OdkazVerejny
         RichEditor = New RichEditDocumentServer
-        RichEditor.LoadDocument(CestaSab.FullName, DocumentFormat.Rtf)
+        RichEditor.LoadDocument(CestaSab.FullName, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
         RichEditor.Options.MailMerge.DataSource = Kolekcia
         RichEditor.Options.MailMerge.ViewMergedData = True
 

@@ -1,8 +1,6 @@
 Imports System.IO.Ports
 Imports System.Net.Sockets
-Imports System.Windows.Forms
 Imports ObneDor.Fw.Data
-Imports ObneDor.EcoSun.Data.iPlatobnyTerminal
 
 Partial Public Class PlatobnyTerminalSonet
     Implements iPlatobnyTerminal

@@ -361,7 +361,7 @@ Partial Public Class PlatobnyTerminalSonet
         Return True
     End Function
 
-    Public Function Platba(pCiastka As Decimal, ByRef pTlacObchodnik As String, ByRef pTlacZakaznik As String) As (Uspech As Boolean, SystemovaChyba As String) Implements iPlatobnyTerminal.Platba
+    Public Function Platba(pCiastka As Decimal, ByRef pTlacObchodnik As String, ByRef pTlacZakaznik As String) As (ok As Boolean, id_transakcie As String) Implements iPlatobnyTerminal.Platba
         pTlacObchodnik = String.Empty
         pTlacZakaznik = String.Empty
 
@@ -386,7 +386,7 @@ Partial Public Class PlatobnyTerminalSonet
         Return (tr.Uspech, tr.SignCode.ToString)
     End Function
 
-    Public Function Vratenie(pCiastka As Decimal, ByRef pTlacObchodnik As String, ByRef pTlacZakaznik As String) As (Uspech As Boolean, SystemovaChyba As String) Implements iPlatobnyTerminal.Vratenie
+    Public Function Vratenie(pCiastka As Decimal, ByRef pTlacObchodnik As String, ByRef pTlacZakaznik As String) As (ok As Boolean, chyba As String) Implements iPlatobnyTerminal.Vratenie
         pTlacObchodnik = String.Empty
         pTlacZakaznik = String.Empty
 
@@ -409,7 +409,7 @@ Partial Public Class PlatobnyTerminalSonet
         Return (tr.Uspech, tr.SignCode.ToString)
     End Function
 
-    Public Function KopiaPotvrdenia(pSystemNumber As String, pNetlacitAleLenZobrazit As Boolean, ByRef pOutputPreZobrazenie As String) As (Uspech As Boolean, SystemovaChyba As String) Implements iPlatobnyTerminal.KopiaPotvrdenia
+    Public Function KopiaPotvrdenia(pSystemNumber As String, pNetlacitAleLenZobrazit As Boolean, ByRef pOutputPreZobrazenie As String) As (ok As Boolean, chyba As String) Implements iPlatobnyTerminal.KopiaPotvrdenia
         pOutputPreZobrazenie = String.Empty
 
         If Not JeInicializovany Then

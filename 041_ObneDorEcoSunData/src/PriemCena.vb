@@ -41,23 +41,23 @@ Public Class PriemCena
         End Get
     End Property
 
-    Public Function IsValidOperandCount(count As Integer) As Boolean Implements ICustomFunctionOperator.IsValidOperandCount
+    Public Function IsValidOperandCount(count As Integer) As Boolean Implements ICustomFunctionOperatorBrowsable.IsValidOperandCount
         ' Evaluate and Format both index up to operand 2, so exactly three operands are
         ' required.
         Return count = 3
     End Function
 
-    Public Function IsValidOperandType(operandIndex As Integer, operandCount As Integer, type As Type) As Boolean Implements ICustomFunctionOperator.IsValidOperandType
+    Public Function IsValidOperandType(operandIndex As Integer, operandCount As Integer, type As Type) As Boolean Implements ICustomFunctionOperatorBrowsable.IsValidOperandType
         Return type Is GetType(Decimal)
     End Function
 
-    Public ReadOnly Property MaxOperandCount As Integer Implements ICustomFunctionOperator.MaxOperandCount
+    Public ReadOnly Property MaxOperandCount As Integer Implements ICustomFunctionOperatorBrowsable.MaxOperandCount
         Get
             Return 3
         End Get
     End Property
 
-    Public ReadOnly Property MinOperandCount As Integer Implements ICustomFunctionOperator.MinOperandCount
+    Public ReadOnly Property MinOperandCount As Integer Implements ICustomFunctionOperatorBrowsable.MinOperandCount
         Get
             Return 3
         End Get

@@ -347,7 +347,7 @@ Public Class tPamPriloha
     ''' </summary>
     <Size(40)>
     <DXDisplayName(GetType(tPamPriloha), "EcoSunDataRes", "PravaDelete", "Práva vymazanie")>
-    Public Property iPravaDelete As String Implements iOpravnenia.PravaDelete
+    Public Property iPravaDelete As String Implements iOpravnenia.iPravaDelete
         Get
             Return _PravaDelete
         End Get
@@ -361,7 +361,7 @@ Public Class tPamPriloha
     ''' </summary>
     <Size(40)> <Indexed>
     <DXDisplayName(GetType(tPamPriloha), "EcoSunDataRes", "PravaRead", "Práva čítanie")>
-    Public Property iPravaRead As String Implements iOpravnenia.PravaRead
+    Public Property iPravaRead As String Implements iOpravnenia.iPravaRead
         Get
             Return _PravaRead
         End Get
@@ -372,7 +372,7 @@ Public Class tPamPriloha
 
     <Size(40)>
     <DXDisplayName(GetType(tPamPriloha), "EcoSunDataRes", "PravaWrite", "Práva zápis")>
-    Public Property iPravaWrite As String Implements iOpravnenia.PravaWrite
+    Public Property iPravaWrite As String Implements iOpravnenia.iPravaWrite
         Get
             Return _PravaWrite
         End Get

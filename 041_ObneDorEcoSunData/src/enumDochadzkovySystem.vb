@@ -6,34 +6,34 @@ Imports ObneDor.Fw.Data
 ''' </summary>
 Public Enum enumDochadzkovySystem
 
-    <DescriptionEN(text:="No attendance system")>
+    <DescriptionEN("No attendance system")>
     Bez_Dochádzky
 
-    <DescriptionEN(text:="Attendance Pro W")>
+    <DescriptionEN("Attendance Pro W")>
     Attendance_Pro_W
 
-    <DescriptionEN(text:="Contal")>
+    <DescriptionEN("Contal")>
     Contal
 
-    <DescriptionEN(text:="Wega")>
+    <DescriptionEN("Wega")>
     Wega
 
-    <DescriptionEN(text:="AMS")>
+    <DescriptionEN("AMS")>
     AMS
 
-    <DescriptionEN(text:="Zenrilio")>
+    <DescriptionEN("Zenrilio")>
     Zenrilio
 
-    <DescriptionEN(text:="Fingera")>
+    <DescriptionEN("Fingera")>
     Fingera
 
-    <DescriptionEN(text:="TIDO")>
+    <DescriptionEN("TIDO")>
     TIDO
 
-    <DescriptionEN(text:="TRANSVYDO")>
+    <DescriptionEN("TRANSVYDO")>
     TRANSVYDO
 
-    <DescriptionEN(text:="ANeT")>
+    <DescriptionEN("ANeT")>
     ANeT
 
 End Enum

@@ -1,6 +1,5 @@
 Imports DevExpress.Data.Filtering
 Imports System.ComponentModel
-Imports System.ComponentModel.DataAnnotations
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Data
 Imports System.IO

@@ -16,7 +16,7 @@ Public Class tDefiniciaPlanuUdrzbyValidator : Inherits ValidatorBase
             Me.TypChyby = DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical
         End Sub
 
-        Public Overrides Function Validacia(Optional ByVal BussinessObjekt As XPObjectObneDor = Nothing) As Boolean
+        Public Overrides Function Validacia(ByVal BussinessObjekt As XPObjectObneDor) As Boolean
             ' Resets the message on each run so an earlier duplicate message does not linger.
             Me.NastavDefaultChybu()
 

@@ -30,7 +30,7 @@ End Sub
     <Indexed>
     <DXDisplayName(GetType(tTypAktivity), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
     <GroupField("Systémové polia")>
-    Public Property iPoradieRiadku As Decimal Implements iPoradie.PoradieRiadku
+    Public Property iPoradieRiadku As Decimal Implements iPoradie.iPoradieRiadku
         Get
             Return _PoradieRiadku
         End Get

@@ -232,7 +232,7 @@ Public Class tKomponentar
 
     ''' <summary>Hodnota predstavuje MG (Množstvo a AG Cena Priemerná) na Karte.</summary>
     <ShowInGrid(InGrid.hide)> <ComponentModel.DXDisplayName(GetType(XpoEcoSunStav), "EcoSunDataRes", NameOf(SumaCenaPriem), "Suma v priem.cene")>
-    <PersistentAlias(NameOf(Komponent) & "." & NameOf(Komponent.Katalog) & "." & NameOf(Komponent.Katalog.CenaPriem) & " * " & NameOf(Mnozstvo))> _
+    <PersistentAlias(NameOf(Komponent) & "." & NameOf(tKarta.Katalog) & "." & NameOf(tKatalog.CenaPriem) & " * " & NameOf(Mnozstvo))> _
     <OpravnenieStlpca("VidietMarzu")> _
     Public ReadOnly Property SumaCenaPriem As Decimal
         Get

@@ -50,7 +50,7 @@ Public Class tKontrola
     <Indexed>
     <DXDisplayName(GetType(tKontrola), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
     <GroupField("Systémové polia")>
-    Public Property iPoradieRiadku() As Decimal Implements iPoradie.Poradie
+    Public Property iPoradieRiadku() As Decimal Implements iPoradie.iPoradieRiadku
         Get
             Return _PoradieRiadku
         End Get

@@ -15,7 +15,7 @@ Public Class tLicDovod
 #Region "Public Properties"
 
     <Indexed, GroupField("Systémové polia"), DXDisplayName(GetType(tLicDovod), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
-    Public Property iPoradieRiadku As Decimal Implements iPoradie.PoradieRiadku
+    Public Property iPoradieRiadku As Decimal Implements iPoradie.iPoradieRiadku
 
     <DXDisplayName(GetType(tLicDovod), "EcoSunDataRes", "LogString", "LogString")>
     Public Overrides ReadOnly Property LogString As String

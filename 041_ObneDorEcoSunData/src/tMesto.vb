@@ -35,7 +35,7 @@ Public Class tMesto
     <IndexedAttribute>
     <System.ComponentModel.DXDisplayName(GetType(tMesto), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
     <GroupField("Systémové polia")>
-    Public Property iPoradieRiadku As Decimal Implements iPoradie.PoradieRiadku
+    Public Property iPoradieRiadku As Decimal Implements iPoradie.iPoradieRiadku
         Get
             Return _PoradieRiadku
         End Get
