@@ -8,9 +8,9 @@ Imports ObneDor.Fw.Data
 ''' <summary>
 ''' Simple lookup table of named service coefficients.
 ''' </summary>
-<Fw.Aplikacia(eAplikaciaTyp.FwEcoSun),
-    Fw.TypTabulky(Fw.TypTabulkyAttribute.Ciselnik.JednoduchyCiselnik),
-    Fw.NazovTabulky("Koeficient obsluhy", "Koeficienty obsluhy")>
+<Fw.Data.Aplikacia(eAplikaciaTyp.FwEcoSun),
+    Fw.Data.TypTabulky(Fw.Data.TypTabulkyAttribute.Ciselnik.JednoduchyCiselnik),
+    Fw.Data.NazovTabulky("Koeficient obsluhy", "Koeficienty obsluhy")>
 Public Class tKoeficientObsluhy
     Inherits XpoEcoSun
 

@@ -22,7 +22,17 @@ Partial Public Class tKontacia
 #End Region
 
 #Region "Properties"
-    Public Overrides Property DruhDokladu As tDruhUctDokladu
+    Private _druhDokladu As tDruhUctDokladu
+    Private _cisloDokladu As Long
+    Private _dokladFA As tDokladFS
+    Private _dokladSkl As tDokladFS
+    Private _polFS As tPolFS
+    Private _PokladnicnyDokladPol As tPokladnicnyDokladPol
+    Private _polDPH As tDph
+    Private _PredkontaciaKod As String
+    Private _Sklad As String
+
+    Public Shadows Property DruhDokladu As tDruhUctDokladu
         Get
             Return _druhDokladu
         End Get
@@ -34,7 +44,7 @@ Partial Public Class tKontacia
     End Property
 
     <DevExpress.Utils.Filtering.FilterLookupAttribute()>
-    Public Overrides Property CisloDokladu As Long
+    Public Shadows Property CisloDokladu As Long
         Get
             Return _cisloDokladu
         End Get

@@ -8,8 +8,8 @@ Imports ObneDor.Fw.Data
 ''' <summary>
 ''' ParentTable mapping stores lines in tTrasa's table, with no table of their own.
 ''' </summary>
-<Fw.Aplikacia(eAplikaciaTyp.FwEcoSunDoprava),
- Fw.NazovTabulky("Linka", "Linky"),
+<Fw.Data.Aplikacia(eAplikaciaTyp.FwEcoSunDoprava),
+ Fw.Data.NazovTabulky("Linka", "Linky"),
 MapInheritance(MapInheritanceType.ParentTable)>
 Public Class tLinka
     Inherits tTrasa
