@@ -196,7 +196,7 @@ Partial Public Class RemoteDataEcoSun
   ''' <param name="pCezGUI">Toto sa pri vyvolaní z vlastného softvéru nastaví na False</param>
   Public Function Inicializacia(pRemoteProstredieOid As Guid, Optional pCezGUI As Boolean = True, Optional jePrveZapnutie As Boolean = False) As (Success As Boolean, Message As String)
     Dim konvertor As New SpravaDatovehoProstredia(New AplikaciaDataEcosun(eAplikaciaTyp.None, New SpolocneAppDataEcoSun))
-    Dim remoteDatoveProstredie As tDatoveProstredie = konvertor.UowDP.FindObject(Of tDatoveProstredie)(CriteriaOperator.Parse(String.Format("{0} = ?", tDatoveProstredie.constFieldNameOfOid), pRemoteProstredieOid))
+    Dim remoteDatoveProstredie As tDatoveProstredie = konvertor.UowDP.FindObject(Of tDatoveProstredie)(CriteriaOperator.Parse(String.Format("{0} = ?", NameOf(tDatoveProstredie.Oid)), pRemoteProstredieOid))
     If remoteDatoveProstredie Is Nothing Then
       Dim msg = String.Format("{0} Nie je možné nájsť zadané pripojenie k vzdialenej centrále!", constMessageBoxNadpis)
       Log(String.Format("Init - {0}", msg))
@@ -248,7 +248,7 @@ Partial Public Class RemoteDataEcoSun
       End If
     End If
     Dim uow As UnitOfWorkEcoSun = VratNoveRemoteUow()
-    Dim remoteUzivatel = uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse(String.Format("{0} = ?", tUzivatel.constFieldNameOfLoginMeno), pUzivatel))
+    Dim remoteUzivatel = uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse(String.Format("{0} = ?", NameOf(tUzivatel.LoginMeno)), pUzivatel))
     If remoteUzivatel Is Nothing Then
       Dim msg = String.Format("{0} Zadaný vzdialený užívateľ neexistuje! {1}", constMessageBoxNadpis, constMessageBoxVyplnLogin)
       Log(String.Format("Login - {0}", msg))
@@ -306,7 +306,7 @@ Partial Public Class RemoteDataEcoSun
     Dim result As Integer
     Dim uow As UnitOfWorkEcoSun = VratNoveRemoteUow()
     Dim xpViewNastaveniaGlobal As XPView = New XpViewSun(uow, GetType(tNastaveniaGlobal))
-    xpViewNastaveniaGlobal.Properties.Add(New ViewProperty(tNastaveniaGlobal.constFieldNameOfVerziaDat, SortDirection.None, String.Format("[{0}]", tNastaveniaGlobal.constFieldNameOfVerziaDat), False, True))
+    xpViewNastaveniaGlobal.Properties.Add(New ViewProperty(NameOf(tNastaveniaGlobal.VerziaDat), SortDirection.None, String.Format("[{0}]", NameOf(tNastaveniaGlobal.VerziaDat)), False, True))
     Try
       result = Convert.ToInt32(xpViewNastaveniaGlobal(0)(0))
     Catch ex As Exception
