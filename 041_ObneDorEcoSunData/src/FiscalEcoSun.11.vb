@@ -328,7 +328,7 @@ Partial Public Class FiscalEcoSun
         DI.PokladnaDoklad = PD
         ' The receipt item is booked at the 0 % VAT rate, with the whole amount as the tax
         ' base.
-        DI.DphSadzba = Pokladna.UOW.FindObject(Of tDphSadzba)(CriteriaOperator.Parse($"{ tDphSadzba.P_.Percento.V }=0"))
+        DI.DphSadzba = Pokladna.UOW.FindObject(Of tDphSadzba)(CriteriaOperator.Parse($"{NameOf(tDphSadzba.Percento)}=0"))
         DI.Prijem = Suma
         DI.PrijemZaklad = Suma
         DI.PrijemDPH = 0

@@ -133,7 +133,7 @@ Partial Public Class FiscalEcoSun
                         'Vratky / vratne obaly
                         sadzbaDph = 0
                         If Not TotalneRozpisiVratkov.ContainsKey(sadzbaDph) Then
-                            TotalneRozpisiVratkov.Add(sadzbaDph, New clsRiadokDph(clsRiadokDph.eTypRiadok.Obaly))
+                            TotalneRozpisiVratkov.Add(sadzbaDph, New clsRiadokDph(clsRiadokDph.eTypRiadok.Obaly, sadzbaDph))
                         End If
                         TotalneRozpisiVratkov(sadzbaDph).PripocitajPolozku(polozka.CenaCelkomDph)
 
@@ -144,7 +144,7 @@ Partial Public Class FiscalEcoSun
             If blok.TypHlavicky = tParagon.eTypHlavicky.UhradaFaktury Then
                 sadzbaDph = 0
                 If Not TotalneRozpisiUhrad.ContainsKey(sadzbaDph) Then
-                    TotalneRozpisiUhrad.Add(sadzbaDph, New clsRiadokDph(clsRiadokDph.eTypRiadok.Faktury))
+                    TotalneRozpisiUhrad.Add(sadzbaDph, New clsRiadokDph(clsRiadokDph.eTypRiadok.Faktury, sadzbaDph))
                 End If
                 ' Invoice payments add the block's ZakladNulova, not its item prices.
                 TotalneRozpisiUhrad(sadzbaDph).PripocitajPolozku(blok.ZakladNulova)
@@ -355,7 +355,7 @@ Partial Public Class FiscalEcoSun
             _zobrazujWaitATextPocasKomunikacieSPokladnou.Item1 = True
 
             Select Case pADE.SpolocneAppDataEcoSun.Nastavenia.PocitacShop.FiscalTyp
-                Case eTypFiscal.FiskalPro, eTypFiscal.FiskalPro_CIT
+                Case eTypFiscal.FiskalProTX, eTypFiscal.FiskalProAndroid
                     _zobrazujWaitATextPocasKomunikacieSPokladnou.Item2 = pADE.SpolocneAppDataEcoSun.Nastavenia.PocitacShop.FiskalProZobrazovatWaitKolieskoPriKomunikacii
                 Case Else
                     _zobrazujWaitATextPocasKomunikacieSPokladnou.Item2 = False

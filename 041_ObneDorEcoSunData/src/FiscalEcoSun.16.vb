@@ -383,7 +383,7 @@ Partial Public Class FiscalEcoSun
 
                 Select Case ADE.Nastavenia.PocitacShop.EFoxTyp
 
-                    Case eTypEFox.Tcp
+                    Case eTypEFox.FiServ
                         _TypDLL = eTypDLL.EFoxTcp
 
                     Case eTypEFox.USB, eTypEFox.COM, eTypEFox.LAN

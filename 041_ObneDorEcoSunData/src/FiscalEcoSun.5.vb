@@ -574,7 +574,7 @@ Partial Public Class FiscalEcoSun : Implements IDisposable
                 End If
                 Return mResult   ' musim skoncit
             Case eTypDLL.EFoxEKasa
-                If EFoxEKasa.VratParagonyPoslednehoObchodnehoDna() Then
+                If EFoxEKasa.VratParagonyPoslednehoObchodnehoDna(Nothing) Then
                 End If
             Case eTypDLL.FiskalPro
                 If FiskalPro.VratParagonyPoslednehoObchodnehoDna() Then

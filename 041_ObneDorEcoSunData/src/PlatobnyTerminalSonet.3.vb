@@ -302,12 +302,12 @@ Partial Public Class PlatobnyTerminalSonet
         Dim TF_SleepRsp = CType(tf, eSonetRspCode_TransactionFlag_SleepRsp)
         Return (TF_SleepRsp, CType(TF_SleepRsp, Integer), EnumHelper.GetDescription(TF_SleepRsp))
     End Function
-    Private Function KonvertujTransactionFlag_StatusRsp(tf As Byte) As (eSonetRspCode_TransactionFlag_StatusInfoRsp, Integer, String)
+    Private Function KonvertujTransactionFlag_StatusRsp(tf As Byte) As (rspCodeEnum As eSonetRspCode_TransactionFlag_StatusInfoRsp, Integer, log As String)
         Dim TF_StatusRsp = CType(tf, eSonetRspCode_TransactionFlag_StatusInfoRsp)
         Return (TF_StatusRsp, CType(TF_StatusRsp, Integer), EnumHelper.GetDescription(TF_StatusRsp))
     End Function
 
-    Private Function KonvertujTransactionFlag_AllOtherRsps(tf As Byte, Optional jePocasUzavierkyAleboMedzisuctu As Boolean = False) As (eSonetRspCode_TransactionFlag_AllOtherFunctionsRsp, Integer, String, Boolean)
+    Private Function KonvertujTransactionFlag_AllOtherRsps(tf As Byte, Optional jePocasUzavierkyAleboMedzisuctu As Boolean = False) As (rspCodeEnum As eSonetRspCode_TransactionFlag_AllOtherFunctionsRsp, Integer, log As String, Boolean)
         ' Odpovede ktore su totozne ku vsetkym uzavierkam a medzisuctom:
         Dim TF_AllOtherRsp = CType(tf, eSonetRspCode_TransactionFlag_AllOtherFunctionsRsp)
         ' Generic and error results are logged and raised to the operator. The tuple is still

@@ -221,7 +221,7 @@ Partial Public Class PlatobnyTerminalSonet
 	Private Function Dll_Wrapper_ReceiptReprint(
 		systemNumber As Integer,
 		pNetlacitAleLenZobrazit As Boolean
-	) As (Ano As Boolean, Chyba As String, response As ReceiptReprintResponse_Sun)
+	) As (Uspech As Boolean, SystemovaChyba As String, response As ReceiptReprintResponse_Sun)
 		' Every operation follows the same order: wait until the terminal is idle, send the
 		' request, wait until the response is ready, then read it. Reading the response before
 		' IsReady reports it breaks that protocol.
@@ -345,7 +345,7 @@ Partial Public Class PlatobnyTerminalSonet
 		jeVratenie As Boolean,
 		ByRef pTlacObchodnik As String,
 		ByRef pTlacZakaznik As String
-	) As (Ano As Boolean, Chyba As String, pCisloSystemoveOut As Integer)
+	) As (Uspech As Boolean, SystemovaChyba As String, SignCode As Integer)
 		Dim statusIsReady = Dll_Wrapper_StatusInfo_IsIdle_Cakaj()
 
 		Dim reqRsp = Dll_Wrapper_CardTransactionReq(suma, jeVratenie)
@@ -589,7 +589,7 @@ Partial Public Class PlatobnyTerminalSonet
 
 #Region "Settlement"
 
-	Private Function Dll_Wrapper_Settlement() As (Ano As Boolean, Chyba As String)
+	Private Function Dll_Wrapper_Settlement() As (Uspech As Boolean, SystemovaChyba As String)
 		Dim statusIsReady = Dll_Wrapper_StatusInfo_IsIdle_Cakaj()
 
 		Dim reqRsp = Dll_Wrapper_SettlementExtReq()
@@ -661,7 +661,7 @@ Partial Public Class PlatobnyTerminalSonet
 		Return retVal
 	End Function
 
-	Private Function Dll_Wrapper_Subtotal() As (Ano As Boolean, Chyba As String)
+	Private Function Dll_Wrapper_Subtotal() As (Uspech As Boolean, SystemovaChyba As String)
 		Dim statusIsReady = Dll_Wrapper_StatusInfo_IsIdle_Cakaj()
 
 		Dim reqRsp = Dll_Wrapper_SubtotalReq()

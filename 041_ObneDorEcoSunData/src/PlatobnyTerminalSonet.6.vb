@@ -17,7 +17,7 @@ Partial Public Class PlatobnyTerminalSonet
 
 #Region "Wrappery pre SUBTOTAL"
 
-    Private Function Dll_Wrapper_SubtotalReq() As (Boolean, String)
+    Private Function Dll_Wrapper_SubtotalReq() As (Ano As Boolean, Chyba As String)
         ' Starts as a failure carrying an unknown-code message. Only rc 0 turns it into
         ' success with an empty message.
         Dim result As (Boolean, String) = (False, "Neznámy návratový kód z Dll_SubtotalReq")

@@ -175,6 +175,13 @@ Partial Public Class PlatobnyTerminalSonet
         ''' </summary>
         <ComponentModel.Description("Finančná transakcia schválená, EET transakcia zamietnutá")>
         Approved_FinancialApproved_EetDeclined = 82
+
+        ''' <summary>
+        ''' KonvertujTransactionFlag_AllOtherRsps (PlatobnyTerminalSonet.3.vb) warns on these two; their
+        ''' codes are not in this table, so they stand above the byte range and no response matches them.
+        ''' </summary>
+        SpecificGeneric = 256
+        ErrorGeneric = 257
     End Enum
 
     ''' <summary>

@@ -334,7 +334,7 @@ Partial Public Class PlatobnyTerminalSonet
             LogARaiseOnText($"Kontrola stavu terminálu: {rs_StatusInfoRsp.Status}")
             ' The status check passes only if the transaction flag is Accepted and the host flag
             ' is Accepted or Accepted2. Any other combination throws.
-            If Not rs_StatusInfoRsp.RspCode_Transaction = eSonetRspCode_TransactionFlag_StatusInfoRsp.Accepted OrElse
+            If Not rs_StatusInfoRsp.RspCode_Transaction = eSonetRspCode_TransactionFlag_StatusInfoRsp.Idle OrElse
                        Not (rs_StatusInfoRsp.RspCode_Host = eSonetRspCode_HostFlag.Accepted OrElse rs_StatusInfoRsp.RspCode_Host = eSonetRspCode_HostFlag.Accepted2) Then
                 logAThrowEx($"Error - Kontrola stavu terminálu vrátila nečakané odpovede: 1) {rs_StatusInfoRsp.SystemovaChyba}; 2) {rs_StatusInfoRsp.Status}")
                 Return False
