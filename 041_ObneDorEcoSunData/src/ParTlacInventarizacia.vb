@@ -41,7 +41,7 @@ End Class
 ''' Report data source for the inventory listing. It can be built from either kind of unit of work.
 ''' </summary>
 <Aplikacia(eAplikaciaTyp.Obrarel),
-TypTabulky(Ciselnik:=False),
+TypTabulky(TypTabulkyAttribute.Ciselnik.False),
 NazovTabulky("Inventúrny súpis", "Inventúrny súpis")>
 Public Class tTlacakInventurnySupis
     Inherits XPObjectObneDor

@@ -8,7 +8,7 @@ Imports ObneDor.Fw.Data
 <Aplikacia(eAplikaciaTyp.Obrarel),
 Aplikacia(eAplikaciaTyp.EcoSun),
 NazovTabulky("Položka výkazu DSN", "Položky výkazu DSN"),
-TypTabulky(Ciselnik:=False)>
+TypTabulky(TypTabulkyAttribute.Ciselnik.False)>
 Public Class tDnsVykazPolozka
     Inherits XpoEcoSunRocna
 

@@ -27,7 +27,7 @@ Public Class tHS
 
     <ShowInGridAttribute(InGrid.Allways)>
     <OracleSize(20)>
-    <Index>
+    <Indexed>
     <DXDisplayNameAttribute(GetType(tHS), "EcoSunDataRes", "Cislo")>
     Public Property Cislo As String
 
