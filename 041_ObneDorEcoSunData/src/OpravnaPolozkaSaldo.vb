@@ -201,6 +201,7 @@ Partial Public Class tOpravnaPolozkaSaldo
         Me.InitValidator(ValidatorGlobal.PridajValidator(New tOpravnaPolozkaSaldoValidator(AplikaciaDataEcoSun)))
     End Sub
 
+    Private _Kontacie As XPCollectionSun(Of tKontacia)
     Public ReadOnly Property Kontacie As XPCollectionSun(Of tKontacia)
         Get
             ' The collection is created on first access and then reused for the life of this
