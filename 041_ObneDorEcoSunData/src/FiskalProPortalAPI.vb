@@ -337,8 +337,8 @@ Public Class FiskalProPortalAPI
       Console.WriteLine("Všetko OK.")
     Else
       ' Výpis chýb
-      For Each err In response.errors
-        Console.WriteLine($"Skupina {err.groupNumber}: {err.message}")
+      For Each chyba In response.errors
+        Console.WriteLine($"Skupina {chyba.groupNumber}: {chyba.message}")
       Next
       ' This returns False only for a nonzero resultCode. A non-2xx HTTP status never reaches
       ' here, because SendPostRequestInternal throws an ApplicationException instead.
@@ -367,8 +367,8 @@ Public Class FiskalProPortalAPI
       Console.WriteLine("Všetko OK.")
     Else
       ' Výpis chýb
-      For Each err In response.errors
-        Console.WriteLine($"Skupina {err.article}: {err.message}")
+      For Each chyba In response.errors
+        Console.WriteLine($"Skupina {chyba.article}: {chyba.message}")
       Next
       ' This returns False only for a nonzero resultCode. HTTP failures arrive as an
       ' ApplicationException from SendPostRequestInternal.

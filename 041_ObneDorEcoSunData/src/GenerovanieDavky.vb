@@ -86,7 +86,7 @@ Public Class GenerovanieDavky
 	Public Sub DoplnPolozkyDokladov()
 		' Only merged documents are taken. Grouping by document means a document with several
 		' entries in the batch has its items added once.
-		Dim Doklady = From dav As tDennik In Davka Where dav.DennikDoklad.BolZluceny Group dav By key = New ha(Of tDennikDoklad)(dav.DennikDoklad) Into Group Select key.DennikDoklad
+		Dim Doklady = From dav As tDennik In Davka Where dav.DennikDoklad.BolZluceny Group dav By key = New With {Key dav.DennikDoklad} Into Group Select key.DennikDoklad
 
 		For Each Doklad As tDennikDoklad In Doklady
 			For Each Polozka As tDennik In Doklad.Polozky

@@ -2,6 +2,10 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
 Public Class IniSpracuj
+    ' Codes of the jobs the Fenrevel data bridge runs (021 MostikDataFenrevelDll.VolajVolbu: 1 web shop, 2 reminders, 3 dispatch).
+    Private Const DatovyMost_WebObchodImport As Integer = 1
+    Private Const DatovyMost_UpomienkaZoSuboru As Integer = 2
+    Private Const DatovyMost_Expedicia As Integer = 3
     Private Subor As String
     Private Typ As String
     Private AppData As AplikaciaDataEcosun

@@ -77,7 +77,7 @@ Public Class KontrolyStavuDatEcoSun
 			.Sprava = "Nie je zvolený typ fiškálnej tlačiarne (SHOP - Shop).",
 			.Podmienka = Function(k As KontrolaStavuDatKontext)
 							 ' Any printer type except Nepoužíva passes.
-							 Return ADE.Nastavenia.PocitacShop.FiscalTyp <> eFiscalTyp.Nepoužíva
+							 Return ADE.Nastavenia.PocitacShop.FiscalTyp <> FiscalEcoSun.eTypFiscal.Nedefinovany
 						 End Function
 		})
 

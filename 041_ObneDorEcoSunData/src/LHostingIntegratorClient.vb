@@ -209,12 +209,12 @@ Partial Public Class LHostingIntegratorClient
             Dim response = Await SendAndParseAsync(Of ClientListResponse)(VytvorRequest(HttpMethod.Get, endpoint), "Nepodarilo sa overiť zákazníckeho klienta.", Nothing).ConfigureAwait(False)
             If Not response.IsSuccess Then Return response.AsFailure(Of ClientResponse)("")
             If response.Value?.Clients Is Nothing Then Return APISAPIResult(Of ClientResponse).FailureUncertain(response.StatusCode, "Chýba zoznam klientov.", Nothing, endpoint, True, Nothing)
-            For Each client In response.Value.Clients
+            For Each klient In response.Value.Clients
                 ' Names are compared ordinally, so a name that differs only in case or surrounding
                 ' spaces is not a match.
-                If client IsNot Nothing AndAlso String.Equals(client.ClientName, name, StringComparison.Ordinal) Then
+                If klient IsNot Nothing AndAlso String.Equals(klient.ClientName, name, StringComparison.Ordinal) Then
                     If mojKlient IsNot Nothing Then Return APISAPIResult(Of ClientResponse).FailureUncertain(response.StatusCode, "Názov klienta nie je jednoznačný.", Nothing, endpoint, True, Nothing)
-                    mojKlient = client
+                    mojKlient = klient
                 End If
             Next
             pageToken = response.Value.NextPageToken

@@ -49,7 +49,7 @@ Public Class MailyMerge : Implements IDisposable
     ''' master template contains the "MasterDetail" document variable. A PDF is written only when
     ''' pStreamPDF is not Nothing.
     ''' </summary>
-    Public Function JedenMasterDetail(pAppData As AplikaciaData, pZaznam As XPObjectObneDor, pKolekciaDetail As XPCollectionSun, pSablonaRTFMaster As String, pSablonaRTFDetail As String, ByRef pStreamPDF As Stream) As String
+    Public Function JedenMasterDetail(pAppData As AplikaciaData, pZaznam As XPObjectObneDor, pKolekciaDetail As XPCollectionSun, pSablonaRTFMaster As String, pSablonaRTFDetail As String, Optional ByRef pStreamPDF As Stream = Nothing) As String
         ' Mail merge needs a list as its data source, so the single record is wrapped in a
         ' one-item collection on the record's own Uow.
         KolekciaMaster = New XPCollectionSun(pZaznam.Uow, pZaznam.GetType(), False)

@@ -126,7 +126,7 @@ Public Class PrehladZakaziekHelper
         ' The splash from the recomputation step is closed before the comparison opens its
         ' own.
         SplashClose(False)
-        UkazProgressBar(lZoznamKariet.AsQueryable.Count, "Generovanie porovnania zákazok a produktivity", lShowProgressBar)
+        UkazProgressBar(lZoznamKariet.Cast(Of Object).Count, "Generovanie porovnania zákazok a produktivity", lShowProgressBar)
         For Each jedna In lZoznamKariet
             lNovy = New tPorovnanieProduktivitaZakazka(Uow)
             lNovy.Zakazka = jedna.Zakazka

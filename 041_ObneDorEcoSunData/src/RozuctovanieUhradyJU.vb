@@ -811,7 +811,7 @@ Public NotInheritable Class RozuctovanieUhradyJU
          riadok.Poznamka = saldo.DajPoznamkuUhrady()
          riadok.HS = saldo.HS
          riadok.Zakazka = saldo.Zakazka
-         riadok.DennikDoklad.PV = If(snimka.Prijem, ePoklPohyb.Prijem, ePoklPohyb.Vydaj)
+         riadok.DennikDoklad.PV = If(snimka.Prijem, ePoklPohyb.Príjem, ePoklPohyb.Výdaj)
          riadok.DennikDoklad.NastavDruhCislo()
          riadok.Prepocet()
       Finally

@@ -448,7 +448,7 @@ Public Class tAgendaPenaznyDennik
         ' creating a document.
         If kurz = 0 Then Return
 
-        Dim Typ As eJUagenda = If(jePokladna, eJUagenda.PokladnicnyDennik, eJUagenda.BankovyDennik)
+        Dim Typ As eJUagenda = If(jePokladna, eJUagenda.Pokladna, eJUagenda.Banka)
         ' Sums every document whose journal is this record and whose kind equals Typ. Grouping
         ' by one journal gives at most one row, and FirstOrDefault returns Nothing when there
         ' are no documents.
@@ -516,7 +516,7 @@ Public Class tAgendaPenaznyDennik
         Dim kurz As Decimal = Mena.DajKurzPreDatum(datumUzavierky.AddDays(1))
         If kurz = 0 Then Return
 
-        Dim Typ As eJUagenda = If(jePokladna, eJUagenda.PokladnicnyDennik, eJUagenda.BankovyDennik)
+        Dim Typ As eJUagenda = If(jePokladna, eJUagenda.Pokladna, eJUagenda.Banka)
         ' Documents of this journal are summed with no date filter, exactly as in the yearly
         ' overload. When this record's Kod differs from Typ, nothing is found and the opening
         ' balances are used.

@@ -37,6 +37,7 @@ namespace DevExpress.XtraRichEdit
                 CalculateDocumentVariable(this, e);
                 if (!e.Handled || e.Value == null) return m.Groups["res"].Value;
                 if (e.Value is RichEditDocumentServer server) return BodyOf(server.ShownRtf);
+                if (e.Value is API.Native.Document document) return BodyOf(document.RtfText);
                 return MailMerge.EscapeRtf(Convert.ToString(e.Value));
             });
         }
