@@ -31,6 +31,10 @@ Public Class FinstatKontrolaBase
         MyBase.New(ADE)
     End Sub
 
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
     Protected Overrides Function Inicializacia(ADE As AplikaciaDataEcosun) As Boolean
         ' Fin is assigned before the checks, so the access properties read this instance even when
         ' initialization fails.

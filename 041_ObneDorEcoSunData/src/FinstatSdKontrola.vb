@@ -80,6 +80,10 @@ Public MustInherit Class FinstatSdKontrola
 		Me.Inicializacia(ADE)
 	End Sub
 
+	' The checks that call Inicializacia themselves (FinstatKontrola, FinstatKontrolaHromadna ...) start from here.
+	Public Sub New()
+	End Sub
+
 	Public Shared Function GetKontrola(ADE As AplikaciaDataEcosun) As FinstatSdKontrola
 		Dim jeVlastnyFinstat As Boolean = False
 		If jeVlastnyFinstat And ADE.Licencie.FinstatVlastny Then

@@ -136,7 +136,7 @@ Public Class tKmenParametre
     If oAplikaciaData Is Nothing Then Return
     ' Without a current user, nothing is logged, but later periods are still updated.
     If oAplikaciaData.AktualnyUzivatel Is Nothing = False Then
-      Dim sCestaAdresaraZmenenychUdajovUzivatel As String = oAplikaciaData.Cesty.UsersDir("TimeParameters",, oAplikaciaData.AktualnyUzivatel.LoginMeno)
+      Dim sCestaAdresaraZmenenychUdajovUzivatel As String = oAplikaciaData.Cesty.UsersDir("TimeParameters", False, oAplikaciaData.AktualnyUzivatel.LoginMeno)
       If Subory.AdresarKontrolaVytvor(sCestaAdresaraZmenenychUdajovUzivatel) = True Then
         ' Opened in append mode. Each change adds one line: time, Oid, property, old value and
         ' new value, separated by five spaces. A null value is written as empty text.

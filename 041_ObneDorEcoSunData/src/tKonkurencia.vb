@@ -18,7 +18,7 @@ Public Class tKonkurencia
         MyBase.New(session)
         ' The validator is attached in the session constructor, so objects loaded from the
         ' database also get it.
-        Dim val = ValidatorGlobal.PridajValidator(Of tKonkurenciaValidator)
+        Dim val = ValidatorGlobal.PridajValidator(New tKonkurenciaValidator)
         MyBase.InitValidator(val)
     End Sub
 

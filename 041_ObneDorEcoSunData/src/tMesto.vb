@@ -42,7 +42,7 @@ Public Class tMesto
         Set(value As Decimal)
             ' NameOf(iPoradie.PoradieRiadku) yields "PoradieRiadku", which is the interface member
             ' name, not the name of this property.
-            SetPropertyValue(Of Decimal)(NameOf(iPoradie.PoradieRiadku), _PoradieRiadku, value)
+            SetPropertyValue(Of Decimal)("PoradieRiadku", _PoradieRiadku, value)
         End Set
     End Property
     Private _PoradieRiadku As Decimal
