@@ -1,5 +1,4 @@
 Imports System.Security.Cryptography.X509Certificates
-Imports saxon = Saxon
 Imports System.Data.SqlClient
 Imports DevExpress.XtraEditors.DXErrorProvider
 Imports System.Web.Configuration
