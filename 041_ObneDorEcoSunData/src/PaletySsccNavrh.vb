@@ -527,7 +527,7 @@ Public NotInheritable Class PaletySsccNavrh
     End Function
 
     Public Function ZmenyNaDorovnanie() As List(Of ZmenaObalu)
-        Return ZdrojeObalov.Select(Function(z) New ZmenaObalu With {.Zdroj = z, .Obal = z.Katalog.CisloNazov, .PovodnyPocet = PocetObalov(z), .NovyPocet = PevnePalety(z) + Palety.Count(Function(p) p.Zdroj Is z AndAlso (p.Existujuca IsNot Nothing OrElse p.Obsah.Count > 0))}).
+        Return ZdrojeObalov.Select(Function(z) New ZmenaObalu With {.Zdroj = z, .Obal = z.Katalog.CisloNazov, .PovodnyPocet = PocetObalov(z), .NovyPocet = PevnePalety(z) + Enumerable.Count(Palety, Function(p) p.Zdroj Is z AndAlso (p.Existujuca IsNot Nothing OrElse p.Obsah.Count > 0))}).
             Where(Function(z) z.NovyPocet <> z.PovodnyPocet).ToList()
     End Function
 

@@ -25,7 +25,7 @@ Public NotInheritable Class RozpocetUhradyJU
         Centy(uhradene)
 
         If uhradene < 0D Then Throw New ArgumentException("Vrátená suma prevyšuje evidované úhrady.")
-        If poradie <> eJuPoradieRozuctovaniaUhrad.Standardne AndAlso poradie <> eJuPoradieRozuctovaniaUhrad.NajskorDPH Then Throw New ArgumentException("Neznáme poradie rozúčtovania úhrady.")
+        If poradie <> eJuPoradieRozuctovaniaUhrad.Pomerne AndAlso poradie <> eJuPoradieRozuctovaniaUhrad.NajskorDPH Then Throw New ArgumentException("Neznáme poradie rozúčtovania úhrady.")
 
         Dim predpis = zlozky.Sum(Function(z) z.Suma)
         ' Anything above the invoice total goes to Preplatok, not to components.

@@ -557,7 +557,7 @@ Public NotInheritable Class RozuctovanieUhradyJU
                Select Case hladina
                   Case eHladinaDPH.Nulová : baseSum = doklad.ZakladNulova
                   Case eHladinaDPH.Základná
-                     If entitySkupiny.Count(Function(g) g.First().DphSadzba IsNot Nothing AndAlso g.First().DphSadzba.TypDph = eDphTyp.Základná) <> 1 Then _
+                     If Enumerable.Count(entitySkupiny, Function(g) g.First().DphSadzba IsNot Nothing AndAlso g.First().DphSadzba.TypDph = eDphTyp.Základná) <> 1 Then _
                         Throw Chyba("chýba rozpis viacerých základných sadzieb DPH.")
                      baseSum = doklad.ZakladZakladna : dphSum = doklad.DphZakladna
                   Case Else
