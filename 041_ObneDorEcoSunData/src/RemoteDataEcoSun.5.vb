@@ -49,7 +49,7 @@ Partial Public Class RemoteDataEcoSun
         End If
 
         Dim lokalnySklad = CType(lokalneUow, Session).FindObject(Of tSklad)(
-            CriteriaOperator.Parse($"{tSklad.Prop.Cislo.TitleSql} = ?", pSkladCislo))
+            CriteriaOperator.Parse($"{NameOf(tSklad.Cislo)} = ?", pSkladCislo))
 
         If lokalnySklad Is Nothing Then
             Dim txt As String = $"Nenašiel sa na lokály sklad ""{pSkladCislo}"""
@@ -232,7 +232,7 @@ Partial Public Class RemoteDataEcoSun
         If remoteKarta Is Nothing Then
             ' Fetched by Oid only when the caller did not pass the card itself.
             remoteKarta = CType(pRemoteUow, Session).FindObject(Of tKarta)(
-                CriteriaOperator.Parse($"{tKarta.Prop.Oid.TitleSql} = ?", pKartaOid))
+                CriteriaOperator.Parse($"{NameOf(tKarta.Oid)} = ?", pKartaOid))
         End If
 
         If remoteKarta Is Nothing Then
@@ -250,7 +250,7 @@ Partial Public Class RemoteDataEcoSun
 
         'Katalog
         If pKontextV3 Is Nothing Then
-            lokalnyKatalog = CType(pLokalneUow, Session).FindObject(Of tKatalog)(CriteriaOperator.Parse($"{tKatalog.Prop.Oid.TitleSql} = ?", remoteKarta.Katalog.Oid))
+            lokalnyKatalog = CType(pLokalneUow, Session).FindObject(Of tKatalog)(CriteriaOperator.Parse($"{NameOf(tKatalog.Oid)} = ?", remoteKarta.Katalog.Oid))
         Else
             pKontextV3.LokalneKatalogy.TryGetValue(remoteKarta.Katalog.Oid, lokalnyKatalog)
         End If
@@ -283,7 +283,7 @@ Partial Public Class RemoteDataEcoSun
         End If
 
         If pKontextV3 Is Nothing Then
-            lokalnaKarta = CType(pLokalneUow, Session).FindObject(Of tKarta)(CriteriaOperator.Parse($"{tKarta.Prop.Oid.TitleSql} = ?", pKartaOid))
+            lokalnaKarta = CType(pLokalneUow, Session).FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Oid)} = ?", pKartaOid))
         Else
             pKontextV3.LokalneKarty.TryGetValue(pKartaOid, lokalnaKarta)
         End If
