@@ -205,7 +205,7 @@ Namespace Data
 				_pokladnicnyDokladBuilder.PridajPlatbu(sumaPlatby, sposobPlatby)
 			End If
 
-			If Validacia.Validuj(ValidujData(Of IReadOnlyCollection(Of TovarovaPolozka)).Vytvor(AddressOf Validacia.PolozkyValidacia, _pokladnicnyDokladBuilder.Polozky)) = False Then
+			If Validacia.Validuj({ValidujData(Of IReadOnlyCollection(Of TovarovaPolozka)).Vytvor(AddressOf Validacia.PolozkyValidacia, _pokladnicnyDokladBuilder.Polozky)}) = False Then
 				Return Nothing
 			End If
 

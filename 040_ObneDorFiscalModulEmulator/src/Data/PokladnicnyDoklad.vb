@@ -109,7 +109,7 @@ Namespace Data
       Get
         ' Cash counts as positive and every other payment type counts as negative. A 5.00 card
         ' payment therefore gives -5.00.
-        Return If(Me.TypPlatby = TypPlatby.Hotovost, Suma, -Suma)
+        Return If(Me.SposobPlatby = SposobPlatby.Hotovost, Suma, -Suma)
       End Get
     End Property
 

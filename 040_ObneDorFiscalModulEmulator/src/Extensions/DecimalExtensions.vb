@@ -10,6 +10,7 @@ Public Module DecimalExtensions
         Return Math.Round(hodnota, pocetDesatinnychMiest, MidpointRounding.AwayFromZero)
     End Function
 
+    <System.Runtime.CompilerServices.Extension()>
     Public Function DajCentovyRozdiel(hodnota As Decimal) As Decimal
 
         Dim textCiastky As String = hodnota.ToString("N3")

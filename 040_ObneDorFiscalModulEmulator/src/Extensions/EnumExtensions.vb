@@ -10,6 +10,7 @@ Friend Module EnumExtensions
         Return aTypDokladu = TypDokladu.UhradaFaktury Or aTypDokladu = TypDokladu.StornoUhradyFaktury
     End Function
 
+    <System.Runtime.CompilerServices.Extension()>
     Public Function DajTypSadzbaDaneId(aTypSadzbaDane As TypSadzbaDane) As String
 
         Select Case aTypSadzbaDane

@@ -80,7 +80,7 @@ Public Module Printer
 
     Public Function Vytlac(pText As String, pTlaciaren As String) As Boolean
 
-        Dim tlac As New BlockovaTlacText
+        Dim tlac As Object = Activator.CreateInstance(Type.GetType("ObneDor.EcoSun.Data.BlockovaTlacText, ObneDor.EcoSun.Data", True))
 
         If Not tlac.NastavTlaciaren(pTlaciaren) Then
 
@@ -89,7 +89,7 @@ Public Module Printer
             Return False
         End If
 
-        tlac.Tlac("EcoSun.NET Fiscal Emulátor", pText)
+        tlac.Tlac(pText)
 
         Return True
     End Function
