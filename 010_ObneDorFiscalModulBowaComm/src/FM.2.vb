@@ -713,7 +713,7 @@ TheEnd:
 
         ' Only trailing NUL padding and then trailing spaces are removed; the rest of the buffer
         ' is kept as returned.
-        Servis = Servis.TrimEnd(ControlChars.NullChar).TrimEnd(ControlChars.Space)
+        Servis = Servis.TrimEnd(ControlChars.NullChar).TrimEnd(" "c)
 
         Payload = Servis
         PaylodColumns = String.Empty
