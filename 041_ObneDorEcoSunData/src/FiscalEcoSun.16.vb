@@ -4,7 +4,6 @@ Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
-Imports ObneDor.FiscalModul
 Imports ObneDor.FiscalModul.KasoTaxIS
 
 Partial Public Class FiscalEcoSun

@@ -101,7 +101,7 @@ Partial Public Class FiscalEcoSun
 		' linked document found supplies the number.
 		For Each mItem As tSaldoPol In mS.Polozky
 			If ADE.Licencie.AppJU Then
-				If mItem.NovyZaznam AndAlso IsNotEmpty(mItem.OidPenaznyDennikPol) Then
+				If mItem.NovyZaznam AndAlso mItem.OidPenaznyDennikPol.IsNotEmpty Then
 					mPD = mItem.Uow.FindObject(Of tPenaznyDennik)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{NameOf(tPenaznyDennik.Oid)} = ?", mItem.OidPenaznyDennikPol))
 					If mPD IsNot Nothing AndAlso mPD.DennikDoklad IsNot Nothing Then
 						mPoklCislo = mPD.DennikDoklad.CisloDokladu
@@ -109,7 +109,7 @@ Partial Public Class FiscalEcoSun
 					End If
 				End If
 			Else
-				If mItem.NovyZaznam AndAlso IsNotEmpty(mItem.OidPokladnicnyDokladPol) Then
+				If mItem.NovyZaznam AndAlso mItem.OidPokladnicnyDokladPol.IsNotEmpty Then
 					mPokPol = mItem.Uow.FindObject(Of tPokladnicnyDokladPol)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse($"{NameOf(tPokladnicnyDokladPol.Oid)} = ?", mItem.OidPokladnicnyDokladPol))
 					If mPokPol IsNot Nothing AndAlso mPokPol.PokladnaDoklad IsNot Nothing Then
 						mPoklCislo = mPokPol.PokladnaDoklad.CisloDokladu

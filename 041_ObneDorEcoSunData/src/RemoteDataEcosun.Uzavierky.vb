@@ -177,7 +177,7 @@ Partial Public Class RemoteDataEcoSun : Implements IDisposable
 
         ' A close without DKP is reported as Critical and skipped. The caller still commits and
         ' reports the update as finished.
-        If IsEmpty(pLokalnaDU.DKP) Then
+        If pLokalnaDU.DKP.IsEmpty Then
             Log("Prenos dennej uzávierky - preskočený: lokálna uzávierka nemá pridelené DKP")
             RaiseEvent OnAktualizaciaStatus(DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical, "Lokálna uzávierka nemá pridelené DKP!", $"Oid: {pLokalnaDU.Oid.ToString}")
             Return
