@@ -21,7 +21,7 @@ Public Class MailingNotifCP
 	Public Sub PosliNotifikacieCP()
 		' Filters on the state's Popis text. Renaming a state changes which quotes get
 		' reminders.
-		Dim UctovneDoklady = New XPCollectionSun(Of tDokladCP)(UOW, CriteriaOperator.Parse(String.Format("{0}.{1}<>? And {2}.{3}<>?", NameOf(tDokladCP.Stav), NameOf(tStavDokladuCP.Popis), NameOf(tDokladCP.Stav), NameOf(tStavDokladuCP.Popis)), "Zamietnutá", "Schválená"))
+		Dim UctovneDoklady = New XPCollectionSun(Of tDokladCP)(UOW, CriteriaOperator.Parse(String.Format("{0}.{1}<>? And {2}.{3}<>?", NameOf(tDokladCP.Stav), NameOf(tStavCPCD.Popis), NameOf(tDokladCP.Stav), NameOf(tStavCPCD.Popis)), "Zamietnutá", "Schválená"))
 		If UctovneDoklady.Count > 0 Then
 			Dim sPouzivatel As tUzivatel = Nothing
 			Dim sPredmetSpravy As String = String.Empty

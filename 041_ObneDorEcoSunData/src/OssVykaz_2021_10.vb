@@ -228,7 +228,7 @@ Public Class OssVykaz_2021_10
     Public Overrides Function GetCriteriaOssVykazRiadok(riadok As tOssVykazRiadok) As DevExpress.Data.Filtering.CriteriaOperator
         ' The half-open range ends at midnight after DatumDo, so times during the last day
         ' still match.
-        Dim cr1 = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} >= ? And {0} < ?", NameOf(tOssVykazRiadokBase.DatumVykaz)), Vykaz.DatumOd.Date, Vykaz.DatumDo.Date.AddDays(1))
+        Dim cr1 = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} >= ? And {0} < ?", NameOf(tDokladPEVE.DatumVykaz)), Vykaz.DatumOd.Date, Vykaz.DatumDo.Date.AddDays(1))
         Dim cr2 = DevExpress.Data.Filtering.CriteriaOperator.Parse("KodOss = ?", riadok.Kod)
         Return DevExpress.Data.Filtering.CriteriaOperator.And(cr1, cr2)
     End Function

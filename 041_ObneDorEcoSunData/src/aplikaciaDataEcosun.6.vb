@@ -97,7 +97,7 @@ Partial Public Class AplikaciaDataEcosun
         ' These three calls sit outside the guard and run every time this method runs.
         CreatePersistentBoolean(dict, GetType(tPripad), "DokonceneAVyfakturovane", "Dokončené a vyfaktúrované", "", Nothing)
         ' Binds dict once so each settings member below needs only type, name and caption.
-        Dim createPMI = Sub(typ As Type, nazov As String, popis As String) CreatePersistentMemberInfo(dict, typ, nazov, popis)
+        Dim createPMI = Sub(typ As Type, nazov As String, popis As String) CreatePersistentString(dict, typ, nazov, popis)
         createPMI(GetType(tNastaveniaOasisGlobal), "SablonaZakazkaVytvorena", "Šablóna - vytvorenie zákazky")
         createPMI(GetType(tNastaveniaOasisGlobal), "SablonaZakazkaDokoncena", "Šablóna - dokončenie zákazky")
         createPMI(GetType(tNastaveniaOasisGlobal), "SablonaZakazkaDokoncenaAVyfakturovana", "Šablóna - dokončenie a vyfakturovanie zákazky")

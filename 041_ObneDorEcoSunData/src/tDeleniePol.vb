@@ -214,7 +214,7 @@ Public Class tDeleniePol
                     ' The prefix is the split's date as two-digit year, month and day, six
                     ' characters in all. NameOf yields just "Cislo", which is also this class's
                     ' field name.
-                    Me.Cislo = GetMaxFieldValueByPrefix(GetType(tDeleniePol), NameOf(tInventura.Cislo), $"{Delenie.Datum.ToString("yyMMdd")}", oAplikaciaData, 2, 0, Nothing, "")
+                    Me.Cislo = GetMaxFieldValueByPrefix(GetType(tDeleniePol), NameOf(tDeleniePol.Cislo), $"{Delenie.Datum.ToString("yyMMdd")}", oAplikaciaData, 2, 0, Nothing, "")
                 End If
             End If
         End With
