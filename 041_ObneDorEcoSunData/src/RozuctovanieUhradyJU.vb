@@ -714,7 +714,7 @@ Public NotInheritable Class RozuctovanieUhradyJU
       If pohyb Is Nothing OrElse
          pohyb.IsDeleted OrElse
          pohyb.DphPohybu OrElse
-         pohyb.PrijemVydaj <> If(prijem, ePrijemVydaj.Prijem, ePrijemVydaj.Vydaj) OrElse
+         pohyb.PrijemVydaj <> If(prijem, eJUprijmyVydavky.PrijmyNezvysujuceZakladDane, eJUprijmyVydavky.VydavkyNeodpocitatelneOdZakladuDane) OrElse
          pohyb.StlpecPohybu = eJUpohyb.DPH_25 OrElse
          pohyb.StlpecPohybu = eJUpohyb.PlatbaDPH_30 Then _
          Throw Chyba("nastavte nedaňový " & If(prijem, "príjmový", "výdavkový") & " pohyb vratného preplatku bez DPH.")
