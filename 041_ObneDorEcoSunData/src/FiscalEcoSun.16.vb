@@ -4,7 +4,6 @@ Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
-Imports ObneDor.FiscalModul
 Imports ObneDor.FiscalModul.KasoTaxIS
 
 Partial Public Class FiscalEcoSun
@@ -383,7 +382,7 @@ Partial Public Class FiscalEcoSun
 
                 Select Case ADE.Nastavenia.PocitacShop.EFoxTyp
 
-                    Case eTypEFox.Tcp
+                    Case eTypEFox.FiServ
                         _TypDLL = eTypDLL.EFoxTcp
 
                     Case eTypEFox.USB, eTypEFox.COM, eTypEFox.LAN

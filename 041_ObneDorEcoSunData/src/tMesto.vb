@@ -35,14 +35,14 @@ Public Class tMesto
     <IndexedAttribute>
     <System.ComponentModel.DXDisplayName(GetType(tMesto), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
     <GroupField("Systémové polia")>
-    Public Property iPoradieRiadku As Decimal Implements iPoradie.PoradieRiadku
+    Public Property iPoradieRiadku As Decimal Implements iPoradie.iPoradieRiadku
         Get
             Return _PoradieRiadku
         End Get
         Set(value As Decimal)
             ' NameOf(iPoradie.PoradieRiadku) yields "PoradieRiadku", which is the interface member
             ' name, not the name of this property.
-            SetPropertyValue(Of Decimal)(NameOf(iPoradie.PoradieRiadku), _PoradieRiadku, value)
+            SetPropertyValue(Of Decimal)("PoradieRiadku", _PoradieRiadku, value)
         End Set
     End Property
     Private _PoradieRiadku As Decimal
