@@ -58,7 +58,7 @@ Public Class TortatixZlucenieOrganizaciiWebMeno : Implements IDisposable
         AplikaciaWin.AktualizujProgress(lIC.ICO, String.Empty, String.Empty, LIndex)
 
         Dim WebMeno As String = Retazce.IbaCisla(lIC.ICO)
-        Update(Of tOrganizacia)(Uow, Function() New tOrganizacia(Uow) With {.WebMeno = WebMeno}, CriteriaOperator.Parse($"{NameOf(tOrganizacia.Oid)} = ?", lIC.Oid))
+        Uow.Update(Of tOrganizacia)(Function() New tOrganizacia(Uow) With {.WebMeno = WebMeno}, CriteriaOperator.Parse($"{NameOf(tOrganizacia.Oid)} = ?", lIC.Oid))
       Next
     End With
     AplikaciaWin.AktualizujProgress(String.Empty, String.Empty, String.Empty, -3)
@@ -73,7 +73,7 @@ Public Class TortatixZlucenieOrganizaciiWebMeno : Implements IDisposable
 
         ' Empty WebMeno is skipped when grouping, so after this no organization is found as a
         ' duplicate.
-        Update(Of tOrganizacia)(Uow, Function() New tOrganizacia(Uow) With {.WebMeno = String.Empty})
+        Uow.Update(Of tOrganizacia)(Function() New tOrganizacia(Uow) With {.WebMeno = String.Empty}, Nothing)
       End With
     End Using
   End Sub
@@ -178,7 +178,7 @@ Public Class TortatixZlucenieOrganizaciiWebMeno : Implements IDisposable
     ' that the final pass can reuse them.
     Dim lCieloveOrganizacie As New List(Of tOrganizacia)
     For Each lDuplicka In lDuplicityOrganizacii
-      For Each org In lDuplicka.Value.Where(Function(x) x.Ciel)
+      For Each org As clsObjektReferencie(Of T) In lDuplicka.Value.Where(Function(x) x.Ciel)
         lCieloveOrganizacie.Add(VratOrganizacia_OfT(org.Objekt))
       Next
     Next
@@ -382,12 +382,12 @@ Public Class TortatixZlucenieOrganizaciiWebMeno : Implements IDisposable
         Dim lOrganizacie As New List(Of tOrganizacia)
         ' Ordered by reference count, most first, so when no ICO matches its WebMeno the fallback
         ' in UrciCielovuOrganizaciu takes the most referenced organization.
-        For Each org In iDuplicita.Value.OrderByDescending(Function(x) x.Referencie.Count)
+        For Each org As clsObjektReferencie(Of T) In iDuplicita.Value.OrderByDescending(Function(x) x.Referencie.Count)
           lOrganizacie.Add(VratOrganizacia_OfT(Of T)(org.Objekt))
         Next
         Dim lCielovyOid As Guid = UrciCielovuOrganizaciu(lOrganizacie)
 
-        For Each org In iDuplicita.Value
+        For Each org As clsObjektReferencie(Of T) In iDuplicita.Value
           If DirectCast(VratXPObject_OfT(Of T)(org.Objekt), XPObjectObneDor).Oid = lCielovyOid Then
             org.Ciel = True
             Exit For

@@ -6,7 +6,7 @@ Imports ObneDor.Fw.Data
 ''' Each level is a separate enum field. Nothing here checks that the four levels fit together.
 ''' </summary>
 <Aplikacia(eAplikaciaTyp.Win)>
-<TypTabulky(TypTabulkyAttribute.Ciselnik)>
+<TypTabulky(TypTabulkyAttribute.Ciselnik.AnoJe)>
 <NazovTabulky("Obalový materiál", "Obalové materiály")>
 Public Class tObalovyMaterial
     Inherits XpoEcoSun

@@ -971,9 +971,9 @@ Public Class tOrganizacia
             Dim vystup = (From Cenniky In New XPQuery(Of tCennik)(Session)
                 Join CenikOrgan In New XPQuery(Of tCennikOrganizacia)(Session)
                     On Cenniky.Oid Equals CenikOrgan.Cennik.Oid
-                      Where CenikOrgan.Organizacia = Oid And Cenniky.Mena Is Nothing _
-                                              And Cenniky.Typ = eTypCennika.Organizacie _
-                                              And (Cenniky.Platnost = eStavCennika.NesplnaPodmienkyHladania Or (Cenniky.Platnost = eStavCennika.Automaticky AndAlso Cenniky.DatumOd.Date <= Today.Date AndAlso Cenniky.DatumDo.Date >= Today.Date)
+                      Where CenikOrgan.Organizacia.Oid = Oid And Cenniky.Mena Is Nothing _
+                                              And Cenniky.Typ = tCennik.eTypCennika.Na_zákazníka _
+                                              And (Cenniky.Platnost = tCennik.ePlatnost.Platný Or (Cenniky.Platnost = tCennik.ePlatnost.Platný_Od_Do AndAlso Cenniky.DatumOd.Date <= Today.Date AndAlso Cenniky.DatumDo.Date >= Today.Date)
                                                 )
                    Select Cenniky).ToList()
 
@@ -987,7 +987,7 @@ Public Class tOrganizacia
                 cennikCriteria = cennikCriteria.Substring(0, cennikCriteria.Length - 1)
             End If
 
-            Dim model = New XPServerCollectionSourceSun(Session, GetType(tCennikPolozka), CriteriaOperator.Parse($"{tCennikPolozka.Fields.Cennik.PropertyName} IN ({cennikCriteria})"), False)
+            Dim model = New XPServerCollectionSourceSun(Session, GetType(tCennikPolozka), CriteriaOperator.Parse($"{NameOf(tCennikPolozka.Cennik)} IN ({cennikCriteria})"), False)
             Return model
         End Get
     End Property

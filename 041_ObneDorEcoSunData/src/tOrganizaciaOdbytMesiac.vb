@@ -223,7 +223,7 @@ Public Class tOrganizaciaOdbytMesiac
         Dim ZoznamOrgOdbytMesiac = DajZoznamOrgOdbytMesiac(Parent, RokUow)
         Dim orgOdbytMesiac As tOrganizaciaOdbytMesiac
         Dim i As Integer = 0
-        For Each org In ZoznamOrgOdbytMesiac
+        For Each org As OrgOdbytMesiac In ZoznamOrgOdbytMesiac
             orgOdbytMesiac = New tOrganizaciaOdbytMesiac(uow)
             orgOdbytMesiac.Typ = org.Typ
             orgOdbytMesiac.OrganizaciaOid = org.Organizacia

@@ -70,7 +70,7 @@ Public Class tOrganizaciaValidator
     Public Overrides Function NovyZaznam(BussinessObjekt As XPObjectObneDor) As Boolean
 
         Dim laOrganizacia As tOrganizacia = CType(BussinessObjekt, tOrganizacia)
-        If laOrganizacia.oAplikaciaData.Nastavenia.Global.CrmCislovatIdOrganizacie Then
+        If laOrganizacia.AplikaciaDataEcoSun.Nastavenia.Global.CrmCislovatIdOrganizacie Then
             laOrganizacia.IdOrganizacie = GetMaxStringByPrefix(GetType(tOrganizacia), "IdOrganizacie", "IdOrganizacieSort", String.Empty, Me.oAplikaciaData)
         End If
 
@@ -697,7 +697,7 @@ Public Class tOrganizaciaValidator
         Public Overrides Function Validacia(BussinessObjekt As XPObjectObneDor) As Boolean
             NastavDefaultChybu()
             Dim laOrganizacia As tOrganizacia = CType(BussinessObjekt, tOrganizacia)
-            If Not laOrganizacia.oAplikaciaData.Nastavenia.Global.MobilCisloPovinneNaOrg AndAlso
+            If Not laOrganizacia.AplikaciaDataEcoSun.Nastavenia.Global.MobilCisloPovinneNaOrg AndAlso
                Not laOrganizacia.oAplikaciaData.SpolocneAppData.Brarotor Then
                 Return True
             End If
@@ -789,7 +789,7 @@ Public Class tOrganizaciaValidator
                 ' tested with non-short-circuit And.
                 If Not (.Obvofen And laOrganizacia.WebObchod) _
                  And
-                        (Not laOrganizacia.oAplikaciaData.Nastavenia.Global.KontaktOsobaPovinnaNaOrg AndAlso
+                        (Not laOrganizacia.AplikaciaDataEcoSun.Nastavenia.Global.KontaktOsobaPovinnaNaOrg AndAlso
                         Not .Brarotor AndAlso
                         Not .Pelnerel) Then
 
@@ -843,7 +843,7 @@ Public Class tOrganizaciaValidator
             ' Under RALRAREX, when mail is not otherwise mandatory, a Dodavatel partner still needs a
             ' mail address.
             If laOrganizacia.oAplikaciaData.SpolocneAppData.RALRAREX Then
-                If Not laOrganizacia.oAplikaciaData.Nastavenia.Global.MailAdresaPovinnaNaOrg Then
+                If Not laOrganizacia.AplikaciaDataEcoSun.Nastavenia.Global.MailAdresaPovinnaNaOrg Then
 
                     If laOrganizacia.TypPartnera = EnumTypPartnera.Dodavatel And IsNothing(laOrganizacia.Mail) Then
                         Return False
@@ -853,7 +853,7 @@ Public Class tOrganizaciaValidator
             End If
             ' In general, mail is required when MailAdresaPovinnaNaOrg is set or under Brarotor.
             ' Only Nothing fails, not an empty string.
-            If Not laOrganizacia.oAplikaciaData.Nastavenia.Global.MailAdresaPovinnaNaOrg AndAlso
+            If Not laOrganizacia.AplikaciaDataEcoSun.Nastavenia.Global.MailAdresaPovinnaNaOrg AndAlso
                Not laOrganizacia.oAplikaciaData.SpolocneAppData.Brarotor Then
                 Return True
             End If
@@ -885,7 +885,7 @@ Public Class tOrganizaciaValidator
             Dim laOrganizacia As tOrganizacia = CType(BussinessObjekt, tOrganizacia)
             ' Phone is required when TelCisloPovinneNaOrg is set or under Brarotor. Only Nothing
             ' fails.
-            If Not laOrganizacia.oAplikaciaData.Nastavenia.Global.TelCisloPovinneNaOrg AndAlso
+            If Not laOrganizacia.AplikaciaDataEcoSun.Nastavenia.Global.TelCisloPovinneNaOrg AndAlso
                 Not laOrganizacia.oAplikaciaData.SpolocneAppData.Brarotor Then
                 Return True
             End If
@@ -915,7 +915,7 @@ Public Class tOrganizaciaValidator
             Dim laOrganizacia As tOrganizacia = CType(BussinessObjekt, tOrganizacia)
 
             ' Enforced only in edit mode and only when ZdrojKontaktuPovinnyNaOrg is set.
-            If Not laOrganizacia.EditMod OrElse Not laOrganizacia.oAplikaciaData.Nastavenia.Global.ZdrojKontaktuPovinnyNaOrg Then
+            If Not laOrganizacia.EditMod OrElse Not laOrganizacia.AplikaciaDataEcoSun.Nastavenia.Global.ZdrojKontaktuPovinnyNaOrg Then
                 Return True
             End If
             If IsNothing(laOrganizacia.ZdrojKontaktu) Then Return False
@@ -941,7 +941,7 @@ Public Class tOrganizaciaValidator
 
             Dim laOrganizacia As tOrganizacia = CType(BussinessObjekt, tOrganizacia)
 
-            If Not laOrganizacia.EditMod OrElse Not laOrganizacia.oAplikaciaData.Nastavenia.Global.PravnySubjektPovinnyNaOrg Then
+            If Not laOrganizacia.EditMod OrElse Not laOrganizacia.AplikaciaDataEcoSun.Nastavenia.Global.PravnySubjektPovinnyNaOrg Then
                 Return True
             End If
 
@@ -970,7 +970,7 @@ Public Class tOrganizaciaValidator
 
             Dim laOrganizacia As tOrganizacia = CType(BussinessObjekt, tOrganizacia)
 
-            If Not laOrganizacia.EditMod OrElse Not laOrganizacia.oAplikaciaData.Nastavenia.Global.TypPartneraPovinnyNaOrg Then
+            If Not laOrganizacia.EditMod OrElse Not laOrganizacia.AplikaciaDataEcoSun.Nastavenia.Global.TypPartneraPovinnyNaOrg Then
                 Return True
             End If
 
@@ -1000,7 +1000,7 @@ Public Class tOrganizaciaValidator
             Dim laOrganizacia As tOrganizacia = CType(BussinessObjekt, tOrganizacia)
 
             ' Enforced only in edit mode with SkratNazovPovinnyNaOrg. Only Nothing fails.
-            If Not laOrganizacia.EditMod OrElse Not laOrganizacia.oAplikaciaData.Nastavenia.Global.SkratNazovPovinnyNaOrg Then
+            If Not laOrganizacia.EditMod OrElse Not laOrganizacia.AplikaciaDataEcoSun.Nastavenia.Global.SkratNazovPovinnyNaOrg Then
                 Return True
             End If
 
@@ -1028,7 +1028,7 @@ Public Class tOrganizaciaValidator
         Public Overrides Function Validacia(BussinessObjekt As XPObjectObneDor) As Boolean
             NastavDefaultChybu()
             Dim laOrganizacia As tOrganizacia = CType(BussinessObjekt, tOrganizacia)
-            If Not laOrganizacia.oAplikaciaData.Nastavenia.Global.DuplicitaOrganizaciaAdresa Then Return True
+            If Not laOrganizacia.AplikaciaDataEcoSun.Nastavenia.Global.DuplicitaOrganizaciaAdresa Then Return True
             If laOrganizacia.FakturacnaAdresa Is Nothing Then Return True
 
             ' Names are compared lower-cased and trimmed on both sides, and the record itself is

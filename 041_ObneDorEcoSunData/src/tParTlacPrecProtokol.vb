@@ -2,7 +2,7 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
 <Aplikacia(eAplikaciaTyp.Win)>
-<TypTabulky(TypTabulkyAttribute.Ciselnik)>
+<TypTabulky(TypTabulkyAttribute.Ciselnik.AnoJe)>
 <ZachovatPriCisteni(eZachovat.RokovaVzorka)>
 Public Class tParTlacPrecProtokol
     Inherits tParTlacDokladPEDL

@@ -144,7 +144,7 @@ Public Class tPlanovacieKalendare
         Get
             ' The weekly workload is split over five working days. Example: 37.5 / 5 = 7.5
             ' hours a day, and 21 working days give 157.5 hours.
-            Dim hodDenne = Uow.AplikaciaData.Nastavenia.GlobalPam.TyzdenPracUvazok / 5
+            Dim hodDenne = Uow.AplikaciaDataEcoSun.Nastavenia.GlobalPam.TyzdenPracUvazok / 5
             Return PocetPracDni * hodDenne
         End Get
     End Property

@@ -465,7 +465,7 @@ Indexed(), GroupField("Príznaky")>
     ''' updated, and a new one is created only when none exists.
     ''' </summary>
     Private Sub AktualizujPolozkuKalendar(lEPolozkaTypDatumPoziadavky As ePolozkaTyp,
-                                          datum_od, datum_do)
+                                          datum_od As Object, datum_do As Object)
         Dim lExists = False
         If datum_od IsNot Nothing And datum_do IsNot Nothing Then
 

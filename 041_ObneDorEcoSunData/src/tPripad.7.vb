@@ -190,7 +190,7 @@ Partial Public Class tPripad : Inherits XpoEcoSun : Implements iOpravnenia, iBil
       ' being deleted.
       If Not AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Obdalio Then Exit Sub
       If Not Typ = eTypPripadu.Zákazka Then Exit Sub
-      If Me.IsDeleted OrElse Me.IsDeleting() Then Exit Sub
+      If Me.IsDeleted OrElse Me.IsDeleting Then Exit Sub
       Dim lGenerujSablonu = Function(value As String) As tSablonaMail
                                 ' The template Oid is read from the last bracket pair, which
                                 ' must end the setting value. A value without brackets, or with

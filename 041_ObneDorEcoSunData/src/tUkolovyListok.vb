@@ -921,6 +921,19 @@ Partial Public Class tUkolovyListok
     Public CasZaZmenuPred As Integer
     <NonPersistent()>
     Public CasKonfiguracia As Integer
+
+    ''' <summary>
+    ''' Written from its callers (tUkolovyListokValidator, 002 EditUkolovyListokNortevik): which of the two
+    ''' times CasKonfiguracia requires. Ine (no time set yet) needs at least one of them.
+    ''' </summary>
+    Public Enum eCasKonfiguracia
+        Ine = 0
+        iba_Zmena = 1
+        iba_Operacia = 2
+        ZiadnyCas = Ine
+        CasZmeny = iba_Zmena
+        CasOperacie = iba_Operacia
+    End Enum
     <NonPersistent()>
     Public CasPrestojePred As Integer
 

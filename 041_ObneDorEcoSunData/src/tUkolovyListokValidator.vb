@@ -175,8 +175,8 @@ Public Class tUkolovyListokValidator
                     ' For example, Ine with both times at 0 fails here and in
                     ' ValidaciaCasOperacia, so each field shows its own message.
                     If .CasZaZmenu < 0 Then Return False
-                    If .CasZaZmenu = 0 AndAlso .CasZaOperaciu = Nothing AndAlso .CasKonfiguracia = eCasKonfiguracia.Ine Then Sprava = "Minimálne čas za zmenu musí byť zadaný" : Return False
-                    If .CasZaZmenu = 0 AndAlso .CasKonfiguracia = eCasKonfiguracia.iba_Zmena Then Sprava = "Čas za zmenu musí byť zadaný" : Return False
+                    If .CasZaZmenu = 0 AndAlso .CasZaOperaciu = Nothing AndAlso .CasKonfiguracia = tUkolovyListok.eCasKonfiguracia.Ine Then Sprava = "Minimálne čas za zmenu musí byť zadaný" : Return False
+                    If .CasZaZmenu = 0 AndAlso .CasKonfiguracia = tUkolovyListok.eCasKonfiguracia.iba_Zmena Then Sprava = "Čas za zmenu musí byť zadaný" : Return False
                 End If
             End With
 
@@ -556,8 +556,8 @@ Public Class tUkolovyListokValidator
                     If .CasZaOperaciu < 0 Then Return False
                     ' This mirrors the shift time rule. With Ine a zero operation time passes
                     ' only if the shift time is nonzero; with iba_Operacia it must be nonzero.
-                    If .CasZaOperaciu = 0 AndAlso (.CasZaZmenu = 0 AndAlso .CasKonfiguracia = eCasKonfiguracia.Ine) Then Sprava = "Minimálne čas za operáciu musí byť zadaný" : Return False
-                    If .CasZaOperaciu = 0 AndAlso .CasKonfiguracia = eCasKonfiguracia.iba_Operacia Then Sprava = "Čas za operáciu musí byť zadaný" : Return False
+                    If .CasZaOperaciu = 0 AndAlso (.CasZaZmenu = 0 AndAlso .CasKonfiguracia = tUkolovyListok.eCasKonfiguracia.Ine) Then Sprava = "Minimálne čas za operáciu musí byť zadaný" : Return False
+                    If .CasZaOperaciu = 0 AndAlso .CasKonfiguracia = tUkolovyListok.eCasKonfiguracia.iba_Operacia Then Sprava = "Čas za operáciu musí byť zadaný" : Return False
                 End If
             End With
 
@@ -591,6 +591,15 @@ Public Class tUkolovyListokValidator
                 If KontrolaZakazky(.Zakazka, .Vyrobok, .Uow) = False Then Return False
                 Return True
             End With
+        End Function
+
+        ''' <summary>
+        ''' Written from its caller: the job concerns the product when an item of one of the job's stock
+        ''' documents is on a card of that product. Without a product there is nothing to check.
+        ''' </summary>
+        Private Function KontrolaZakazky(lZakazka As tPripad, lVyrobok As tKatalog, lUow As DevExpress.Xpo.Session) As Boolean
+            If lVyrobok Is Nothing Then Return True
+            Return New DevExpress.Xpo.XPQuery(Of tPolFS)(lUow).Any(Function(p) p.DokladFS.Zakazka.Oid = lZakazka.Oid AndAlso p.SkladKarta.Katalog.Oid = lVyrobok.Oid)
         End Function
     End Class
 
