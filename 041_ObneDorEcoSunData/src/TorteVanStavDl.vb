@@ -40,4 +40,9 @@ Public Enum TorteVanStavDl
     ''' Zneplatnenie sa nastavuje pre prípad, automatickou výmenou kódu v UI, ak sa nejedná o reženie pre prípad, ak klient notifikoval chybou reprintovanie. 
     ''' </summary>
     Zlyhala
+
+    ''' <summary>
+    ''' Name the master's paper check (TorteVanSluzba.RozhodniTlac) uses for a label confirmed as printed: the same state as Vytlaceny.
+    ''' </summary>
+    Potvrdeny = Vytlaceny
 End Enum

@@ -106,7 +106,7 @@ Public NotInheritable Class WoodUlohyKontroly
                  .Zodpovedny = fakturanti(0),
                  .Dalsi = String.Join(";",
                                       (From u In fakturanti.Skip(1)
-                                       Select u.Oid.ToString))
+                                       Select Oid = u.Oid.ToString))
         })
       End If
     End If

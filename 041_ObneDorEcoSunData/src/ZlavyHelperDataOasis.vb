@@ -137,7 +137,7 @@ Public Class ZlavyHelperDataOasis
             Me.Doklad = ldoklad
             Dim lParamZlavy As tParamZlavy = ObratovaDokladovaZlava()
 
-            VyskaObratovejZlavy = Me.Doklad.Organizacia.ObratovuZlavu(Me.ObratovaZlavaNaDoklad, textPouzitejZlavy, ZlaOdpoved, Me.Doklad, DokladUow)
+            VyskaObratovejZlavy = Me.Doklad.Organizacia.ObratovuZlavu(Me.ObratovaZlavaNaDoklad, textPouzitejZlavy, ZlaOdpoved, Me.Doklad, DokladUow, Nothing, 0)
 
         Else
             VyskaObratovejZlavy = ZlaOdpoved

@@ -43,7 +43,7 @@ Public Class tOsobaValidator
             ' A code is generated only in Bukna mode, and only when a new record is created.
             ' This step never rejects the record.
             lKod = DataSpolFun.GetMaxFieldValueByPrefix(GetType(tOsoba), "Kod", String.Empty, oAplikaciaData, 4, 0, Nothing, "")
-            oOsoba.SetMemberValue(NameOf(tOsoba.Kod), lKod)
+            oOsoba.SetMemberValue("Kod", lKod)
         End If
         Return True
     End Function

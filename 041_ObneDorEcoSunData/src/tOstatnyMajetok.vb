@@ -508,7 +508,7 @@ Public Class tOdpisovanyMajetokValidator
 
         Public Sub New()
             MyBase.New()
-            PropertyName = NameOf(tPohybMajetok.Deleted_FS)
+            PropertyName = "Deleted_FS"
             TypChyby = DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical
 
         End Sub

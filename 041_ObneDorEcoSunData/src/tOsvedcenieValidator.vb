@@ -11,9 +11,9 @@ Imports DevExpress.XtraEditors.DXErrorProvider
 ''' certificate number is unique.
 ''' </summary>
 Public Class tOsvedcenieValidator
-    Inherits Fw.ValidatorBase
+    Inherits ValidatorBase
 
-    Public Sub New(lAplikaciaData As Fw.AplikaciaData)
+    Public Sub New(lAplikaciaData As AplikaciaData)
         oAplikaciaData = lAplikaciaData
     End Sub
 
@@ -40,7 +40,7 @@ Public Class tOsvedcenieValidator
             MyBase.Sprava = Pro_tOsvedcenieValidator_MusiBytZadanyTypSkolenia
             MyBase.TypChyby = ErrorType.Critical
         End Sub
-        Public Overrides Function Validacia(ByVal BussinessObjekt As Fw.XPObjectObneDor) As Boolean
+        Public Overrides Function Validacia(ByVal BussinessObjekt As XPObjectObneDor) As Boolean
             ' Every rule resets to its Critical default first and clears TypChyby to None only
             ' on the passing path. Any early Return False therefore leaves a Critical error
             ' with the current Sprava.
@@ -67,7 +67,7 @@ Public Class tOsvedcenieValidator
             MyBase.Sprava = Pro_tOsvedcenieValidator_MusiBytZadanyDruhSkolenia
             MyBase.TypChyby = ErrorType.Critical
         End Sub
-        Public Overrides Function Validacia(ByVal BussinessObjekt As Fw.XPObjectObneDor) As Boolean
+        Public Overrides Function Validacia(ByVal BussinessObjekt As XPObjectObneDor) As Boolean
             NastavDefaultChybu()
 
             Dim osvedcenie As tOsvedcenie = DirectCast(BussinessObjekt, tOsvedcenie)
@@ -91,7 +91,7 @@ Public Class tOsvedcenieValidator
             MyBase.Sprava = Pro_tOsvedcenieValidator_MusiBytZadanyVlastnikZaznamu
             MyBase.TypChyby = ErrorType.Critical
         End Sub
-        Public Overrides Function Validacia(ByVal BussinessObjekt As Fw.XPObjectObneDor) As Boolean
+        Public Overrides Function Validacia(ByVal BussinessObjekt As XPObjectObneDor) As Boolean
             NastavDefaultChybu()
 
             Dim lOsvedcenie As tOsvedcenie = DirectCast(BussinessObjekt, tOsvedcenie)
@@ -158,7 +158,7 @@ Public Class tOsvedcenieValidator
             MyBase.Sprava = Pro_tOsvedcenieValidator_DatumPrideleniaZaznamuNesmieBytMensiAkoDatumUkonceniaJeho
             MyBase.TypChyby = ErrorType.Critical
         End Sub
-        Public Overrides Function Validacia(ByVal BussinessObjekt As Fw.XPObjectObneDor) As Boolean
+        Public Overrides Function Validacia(ByVal BussinessObjekt As XPObjectObneDor) As Boolean
             NastavDefaultChybu()
 
             Dim osvedcenie As tOsvedcenie = DirectCast(BussinessObjekt, tOsvedcenie)
@@ -194,7 +194,7 @@ Public Class tOsvedcenieValidator
             MyBase.Sprava = Pro_tOsvedcenieValidator_DuplicitaZaznamSTakymtoCislomOsvedceniaUzExistuje
             MyBase.TypChyby = ErrorType.Critical
         End Sub
-        Public Overrides Function Validacia(ByVal BussinessObjekt As Fw.XPObjectObneDor) As Boolean
+        Public Overrides Function Validacia(ByVal BussinessObjekt As XPObjectObneDor) As Boolean
             NastavDefaultChybu()
             ' Uniqueness of CisloOsvedcenia is decided by the inherited ValidaciaDuplicity.
             ' This rule only turns its result into the error state.

@@ -50,7 +50,7 @@ Public Class tPamUctovnaDavkaValidator
         Inherits ValidaciaDelete
 
         Sub New()
-            MyBase.PropertyName = NameOf(tPamUctovnaDavka.Deleted_FS)
+            MyBase.PropertyName = "Deleted_FS"
             ' Critical is set once here and never changed, so both refusals below block the delete
             ' at that level.
             MyBase.TypChyby = DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical

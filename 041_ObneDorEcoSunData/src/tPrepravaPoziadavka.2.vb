@@ -182,7 +182,7 @@ Public Class tPrepravaPoziadavka
     <AggregatedAttribute, Association("PrepravaPoziadavka-Polozka", GetType(tPrepravaPoziadavkaPol))>
     Public Overridable ReadOnly Property Polozky As XPCollectionSun(Of tPrepravaPoziadavkaPol)
         Get
-            Return GetCollection(Of tPrepravaPoziadavkaPol)()
+            Return GetCollection(Of tPrepravaPoziadavkaPol)(NameOf(Polozky))
         End Get
     End Property
 

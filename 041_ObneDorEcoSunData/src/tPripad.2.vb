@@ -128,7 +128,7 @@ Partial Public Class tPripad
 
     Protected Overrides Sub OnDeleting()
         MyBase.OnDeleting()
-        If UlohyAll IsNot Nothing Then UlohyAll.NoSecurity = True 'toto je bug nutne kontrolova ci nema bi null aj novy commit na devexpres
+        If Ulohy IsNot Nothing Then Ulohy.NoSecurity = True 'toto je bug nutne kontrolova ci nema bi null aj novy commit na devexpres
 
         Me.UzavritKalendarovuPolozkuPripad()
         Me.UzavritKalendar()

@@ -45,7 +45,7 @@ Public Class tRallevikPlanVyrobyValidator
             ' Only rows with Charakter Vyrobok go through the second check; other rows pass
             ' once the priority is positive.
             If planVyroby.Charakter = tRallevikPlanVyroby.eCharakter.Vyrobok Then
-                Dim existujeCisloPriority = (From plan In planVyroby(0) Where plan IsNot planVyroby AndAlso plan.Charakter = tRallevikPlanVyroby.eCharakter.Vyrobok).Any
+                Dim existujeCisloPriority = (From plan In New XPQuery(Of tRallevikPlanVyroby)(planVyroby.Session) Where plan.Oid <> planVyroby.Oid AndAlso plan.Charakter = tRallevikPlanVyroby.eCharakter.Vyrobok AndAlso plan.PrioritaDec = planVyroby.PrioritaDec).Any
                 If existujeCisloPriority = True Then
                     Sprava = $"Priorita {planVyroby.PrioritaDec} už existuje"
                     Return False

@@ -140,7 +140,7 @@ Public Class tVyrobnyPrikazPol
 	<Aggregated, Association("VpPol-Komponent", GetType(tKomponentar))> _
 	Public ReadOnly Property Komponenty() As XPCollectionSun(Of tKomponentar)
 		Get
-			Return GetCollection(Of tKomponentar)()
+			Return GetCollection(Of tKomponentar)(NameOf(Komponenty))
 		End Get
 	End Property
 
@@ -256,7 +256,7 @@ Public Class tVyrobnyPrikazPol
 		Dim vvn = Katalog.VykonovaNorma
 		' Operations are sorted by sequence number so tickets are created and numbered in
 		' operation order.
-		vvn.Sorting = New SortingCollection From {New SortProperty(NameOf(tVykonovaNorma.PoradoveCislo), SortingDirection.Ascending)}
+		vvn.Sorting = New SortingCollection From {New SortProperty(NameOf(tVykonovaNorma.iPoradieRiadku), SortingDirection.Ascending)}
 		If CiselnyUL Is Nothing Then
 			CiselnyUL = (From r As tCiselnyRad In New XPQuery(Of tCiselnyRad)(Uow) Where r.Nazov = "Všeobecný").FirstOrDefault
 		End If

@@ -36,7 +36,7 @@ Public Class tWfsDefinicia
       Return _nazov
     End Get
     Set
-      SetPropertyValue(_nazov, Value)
+      SetPropertyValue(NameOf(Nazov), _nazov, Value)
     End Set
   End Property
 
@@ -45,7 +45,7 @@ Public Class tWfsDefinicia
       Return _typ
     End Get
     Set
-      SetPropertyValue(_typ, Value)
+      SetPropertyValue(NameOf(Typ), _typ, Value)
     End Set
   End Property
 
@@ -54,7 +54,7 @@ Public Class tWfsDefinicia
       Return _schvalujeOrganizacia
     End Get
     Set(value As tOrganizacia)
-      SetPropertyValue(_schvalujeOrganizacia, value)
+      SetPropertyValue(NameOf(SchvalujeOrganizacia), _schvalujeOrganizacia, value)
     End Set
   End Property
 
@@ -63,29 +63,29 @@ Public Class tWfsDefinicia
       Return _nadSumu
     End Get
     Set(value As Decimal)
-      SetPropertyValue(_nadSumu, value)
+      SetPropertyValue(NameOf(NadSumu), _nadSumu, value)
     End Set
   End Property
 
-  <ShowInGrid([False])>
+  <ShowInGrid(InGrid.[False])>
   <DXDisplayName(GetType(tWfsDefinicia), "EcoSunDataRes", NameOf(Neplatna), "Neplatná definícia")>
   Public Property Neplatna As Boolean
     Get
       Return _neplatna
     End Get
     Set(value As Boolean)
-      SetPropertyValue(_neplatna, value)
+      SetPropertyValue(NameOf(Neplatna), _neplatna, value)
     End Set
   End Property
 
-  <ShowInGrid([False])>
+  <ShowInGrid(InGrid.[False])>
   <DXDisplayName(GetType(tWfsDefinicia), "EcoSunDataRes", NameOf(Globalna), "Globálna definícia")>
   Public Property Globalna As Boolean?
     Get
       Return _globalna
     End Get
     Set(value As Boolean?)
-      SetPropertyValue(_globalna, value)
+      SetPropertyValue(NameOf(Globalna), _globalna, value)
     End Set
   End Property
 
