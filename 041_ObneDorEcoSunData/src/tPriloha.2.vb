@@ -102,6 +102,22 @@ Public Class tPriloha : Inherits tPrilohaBase
 
 #Region "Vzťahy"
 
+    Private _Agenda As eAplikaciaTyp
+    ''' <summary>
+    ''' Written from its callers (OnSaving here; 003 payroll exports and imports set it): the agenda
+    ''' (application part) the attachment belongs to.
+    ''' </summary>
+    <DXDisplayName(GetType(tPriloha), "EcoSunDataRes", "Agenda", "Agenda")>
+    <GroupField("Zaradenie")>
+    Public Property Agenda As eAplikaciaTyp
+        Get
+            Return _Agenda
+        End Get
+        Set(value As eAplikaciaTyp)
+            SetPropertyValue(Of eAplikaciaTyp)("Agenda", _Agenda, value)
+        End Set
+    End Property
+
     Private _Mailing As tMailing
     <Association("Mailing-Prilohy")>
     <DXDisplayName(GetType(tPriloha), "EcoSunDataRes", "Mailing", "Mailing")>

@@ -277,7 +277,7 @@ Public Class tPrilohaRocna
 
             ' A logger is obtained and disposed for each deleted attachment. Entries go to the
             ' "logs_del_attchmts" log with the "txt" extension.
-            Using lgr As ObneDor.Fw.Data.IFileLogger = ObneDor.Fw.Data.Logger.GetLogger(Me.oAplikaciaData, "logs_del_attchmts", False, False, True, "txt", "")
+            Using lgr As ObneDor.Fw.Data.IFileLogger = ObneDor.Fw.Data.SunLogger.GetLogger(Me.oAplikaciaData, "logs_del_attchmts", False, False, True, "txt", "")
                 ' Each entry is a 30-dash separator followed by the timestamp, login, machine,
                 ' thread and Oid, with the stack trace on the following lines.
                 lgr.ReportInfo($"{New String("-"c, 30)} {vbCrLf}{Now} | login={login}; pc={PCname}; threadID={threadID}; oid={oid}; stack:{vbCrLf}{stackTrace}")

@@ -134,6 +134,25 @@ Partial Public Class tPripad
         Me.UzavritKalendar()
 
     End Sub
+
+    ''' <summary>
+    ''' Written from its caller (OnDeleting): the case's own calendar items (PolozkyKalendar) are deleted
+    ''' with the case.
+    ''' </summary>
+    Private Sub UzavritKalendarovuPolozkuPripad()
+        For Each lPolozka As tPripadKalendar In PolozkyKalendar.Cast(Of tPripadKalendar)().ToList()
+            lPolozka.Delete()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Written from its caller (OnDeleting): the case's tasks are taken out of the calendar (tUloha.Kalendar).
+    ''' </summary>
+    Private Sub UzavritKalendar()
+        For Each lUloha As tUloha In Ulohy.Cast(Of tUloha)().ToList()
+            If lUloha.Kalendar Then lUloha.Kalendar = False
+        Next
+    End Sub
     Public Overrides Sub VypniAgregovaneKriteria()
         MyBase.VypniAgregovaneKriteria()
         ' Clears the attachment filter so that all attachments are loaded, not only those visible

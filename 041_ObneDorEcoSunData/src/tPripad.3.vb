@@ -452,7 +452,7 @@ Partial Public Class tPripad
     <Size(250)>
     <DXDisplayName(GetType(tPripad), "EcoSunDataRes", "Popis", "Popis")>
     <ShowInGrid(InGrid.Default)>
-    Public Property Popis As String Implements iSpravy.Popis
+    Public Property Popis As String
         Get
             Return _Popis
         End Get

@@ -114,6 +114,21 @@ Partial Public Class tPripad
         End Set
     End Property
 
+    Private _VygenerovanaUloha As Boolean
+    ''' <summary>
+    ''' Written from its callers (Fields.VygenerovanaUloha; 014 KontrolaLicenciiElraRel sets it when it creates the
+    ''' case's renewal task and filters on it, EditProjekt binds it): a task has been generated for the case.
+    ''' </summary>
+    <DXDisplayName(GetType(tPripad), "EcoSunDataRes", "VygenerovanaUloha", "Vygenerovaná úloha")>
+    Public Property VygenerovanaUloha As Boolean
+        Get
+            Return _VygenerovanaUloha
+        End Get
+        Set
+            SetPropertyValue("VygenerovanaUloha", _VygenerovanaUloha, Value)
+        End Set
+    End Property
+
     <ShowInGrid(InGrid.JeMIESTNE)>
     <DXDisplayName(GetType(tPripad), "EcoSunDataRes", "Uzavrete", "Uzavretý")>
     Public Property Uzavrete As Boolean

@@ -212,7 +212,7 @@ Partial Public Class tPripad : Inherits XpoEcoSun : Implements iOpravnenia, iBil
 
       Dim lVyberAdresu = Function(ParAdresy() As tKomunikacneCislo)
                              ' Missing contacts are dropped before the addresses are joined.
-                             Return ParAdresy.Where(Function(k) Not k Is Nothing).Select(Function(komunikacie) komunikacie.Adresa).ToArray.Join
+                             Return String.Join(";", ParAdresy.Where(Function(k) Not k Is Nothing).Select(Function(komunikacie) komunikacie.Cislo))
                          End Function
 
       ' The invoice address comes first, then the main mail, then every other mail of the
@@ -254,7 +254,7 @@ Partial Public Class tPripad : Inherits XpoEcoSun : Implements iOpravnenia, iBil
               lOdoslanie.Sablona = lGenerujSablonu(Uow.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.GetMemberValue("SablonaZakazkaDokoncenaAVyfakturovana")?.ToString)
               lOdoslanie.NazovSuboru = My.Resources.Pro_tPripad_DokoncenieAVyfakturovanieZakazky
               Dim lPripadovePrilohy = New List(Of IO.FileInfo)
-              Dim lPridajPrilohu = Sub(priloha As tPrilohaNpBase) lPripadovePrilohy.Add(priloha)
+              Dim lPridajPrilohu = Sub(priloha As tPrilohaNpBase) lPripadovePrilohy.Add(priloha.UlozSuborDoTemp())
               Dim lDokladyZakazky = New XPQuery(Of tDokladVE)(Uow).Where(Function(fv) fv.FA AndAlso fv.Zakazka Is Me)
               For Each lDoklad In lDokladyZakazky
                   For Each lPrilohaRocna As tPrilohaRocna In lDoklad.Prilohy

@@ -355,7 +355,7 @@ Partial Public Class tPripad
         End Property
         Public ReadOnly Property LikvidacneListy As OperandProperty
             Get
-                Return New OperandProperty(GetNestedName(NameOf(tPripad.LikvidacneListy)))
+                Return New OperandProperty(GetNestedName("LikvidacneListy"))
             End Get
         End Property
         Public ReadOnly Property LogString As OperandProperty
