@@ -169,7 +169,7 @@ Public Class ReceiptData
             ' For example, 12.00 and 8.00 at rate 20 give 20.00.
             Dim sumVatItems As Decimal = Aggregate i In sadzba Into Sum(i.Price)
             ' The VAT column is this gross sum minus the net amount.
-            Dim sumNonVatItems As Decimal = sumVatItems.DajCenaBezDph(taxRate)
+            Dim sumNonVatItems As Decimal = DajCenaBezDph(sumVatItems, taxRate)
 
             ' The -10 and 10 widths pad the columns but never cut longer values.
             vystup.AppendFormat(CLang, $"{sTaxRate,-10}{sumNonVatItems,10:C}{sumVatItems - sumNonVatItems,10:C}{Environment.NewLine}")

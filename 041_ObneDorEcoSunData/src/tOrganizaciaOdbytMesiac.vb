@@ -307,7 +307,7 @@ Public Class tOrganizaciaOdbytMesiac
         ' In calendar mode the month comes from ObdobieMesiac, not from Datum, and Rok stays
         ' unset. The date filter above still uses Datum.
         If RokUow.AplikaciaData.ROT.AppRok.JeKalendarny Then
-            org = Zoznam.Where(Function(dok) dok.Tpoh = eTPoh.Odchadzajuci200 And dok.FA).
+            org = Zoznam.Where(Function(dok) dok.Tpoh = eTPoh.VE And dok.FA).
             Select(Function(dok) New OrgOdbytMesiac() With {
                        .Organizacia = dok.Organizacia.Oid,
                        .Mesiac = dok.ObdobieMesiac,
@@ -317,7 +317,7 @@ Public Class tOrganizaciaOdbytMesiac
             Return org
         End If
 
-        org = Zoznam.Where(Function(dok) dok.Tpoh = eTPoh.Odchadzajuci200 And dok.FA).
+        org = Zoznam.Where(Function(dok) dok.Tpoh = eTPoh.VE And dok.FA).
             Select(Function(dok) New OrgOdbytMesiac() With {
                    .Organizacia = dok.Organizacia.Oid,
                    .Rok = dok.Datum.Year,
