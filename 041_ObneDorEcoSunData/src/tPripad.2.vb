@@ -338,7 +338,7 @@ Indexed(), GroupField("Príznaky")>
         End Get
     End Property
 
-    <Association(сПроект_tBilancia)>
+    <Association("Pripad-Bilancia")>
     Public ReadOnly Property Bilancia As XPCollectionSun(Of tBilancia) Implements iBilancia.Bilancia
         Get
             Return CType(GetCollection(Of tBilancia)(NameOf(Bilancia)), XPCollectionSun(Of tBilancia))
