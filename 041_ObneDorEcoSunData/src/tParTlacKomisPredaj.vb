@@ -12,13 +12,6 @@ Imports ObneDor.Fw.Data
 Public Class tParTlacDoklad
     Inherits XpoEcoSun
 
-    ''' <summary>
-    ''' Written from their callers (NastFenrevelTlacParametre builds its criteria with them): the names of the
-    ''' user column and of the parameter-type column the derived print-parameter classes have.
-    ''' </summary>
-    Public Const FN_Uzivatel As String = "Uzivatel"
-    Public Const FN_TypParametrov As String = "TypParametrov"
-
 
 #Region "Deklaracia premennych objektu"
     Private _koncovkaObrazkuSuboru As String
