@@ -1015,16 +1015,16 @@ Public Class tOrganizacia
     <DevExpress.Xpo.Size(40)>
     <DXDisplayName(GetType(tOrganizacia), "EcoSunDataRes", "PravaDelete", "Práva výmaz")>
     <GroupField("Oprávnenia")>
-    Public Property iPravaDelete As String Implements iOpravnenia.PravaDelete
+    Public Property iPravaDelete As String Implements iOpravnenia.iPravaDelete
     <DevExpress.Xpo.Size(40)>
     <DevExpress.Xpo.Indexed()>
     <DXDisplayName(GetType(tOrganizacia), "EcoSunDataRes", "PravaRead", "Práva čítanie")>
     <GroupField("Oprávnenia")>
-    Public Property iPravaRead As String Implements iOpravnenia.PravaRead
+    Public Property iPravaRead As String Implements iOpravnenia.iPravaRead
     <DevExpress.Xpo.Size(40)>
     <DXDisplayName(GetType(tOrganizacia), "EcoSunDataRes", "PravaWrite", "Práva zápis")>
     <GroupField("Oprávnenia")>
-    Public Property iPravaWrite As String Implements iOpravnenia.PravaWrite
+    Public Property iPravaWrite As String Implements iOpravnenia.iPravaWrite
 
 
     <DXDisplayName(GetType(tOrganizacia), "EcoSunDataRes", "DanovyUrad", "Daňový úrad")>

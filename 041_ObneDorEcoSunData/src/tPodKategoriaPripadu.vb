@@ -16,7 +16,7 @@ Public Class tPodKategoriaPripadu
     Public Shared EditForm As System.Type
 
     <Indexed> <DXDisplayName(GetType(tPodKategoriaPripadu), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")> <GroupField("Systémové polia")>
-    Public Property iPoradieRiadku As Decimal Implements iPoradie.PoradieRiadku
+    Public Property iPoradieRiadku As Decimal Implements iPoradie.iPoradieRiadku
 
 
     <Persistent()> <ShowInGrid()>
@@ -36,7 +36,7 @@ Public Class tPodKategoriaPripadu
     Public Property Nazov As String
 
     <DXDisplayName(GetType(tPodKategoriaPripadu), "EcoSunDataRes", "LogString", "LogString")>
-    Public Overrides ReadOnly Property LogString As String Implements iPoradie.LogString
+    Public Overrides ReadOnly Property LogString As String
         Get
             Return Me.Nazov
         End Get

@@ -75,7 +75,7 @@ Public Class tPrevadzka
     <Size(40)>
     <GroupField("Oprávnenia")>
     <DXDisplayName(GetType(tPrevadzka), "EcoSunDataRes", "PravaWrite", "Práva výmaz")>
-    Public Property iPravaDelete As String Implements iOpravnenia.PravaDelete
+    Public Property iPravaDelete As String Implements iOpravnenia.iPravaDelete
         Get
             Return _PravaDelete
         End Get
@@ -93,7 +93,7 @@ Public Class tPrevadzka
     <Indexed>
     <GroupField("Oprávnenia")>
     <DXDisplayName(GetType(tPrevadzka), "EcoSunDataRes", "PravaWrite", "Práva čítanie")>
-    Public Property iPravaRead As String Implements iOpravnenia.PravaRead
+    Public Property iPravaRead As String Implements iOpravnenia.iPravaRead
         Get
             Return _PravaRead
         End Get
@@ -105,7 +105,7 @@ Public Class tPrevadzka
     <Size(40)>
     <GroupField("Oprávnenia")>
     <DXDisplayName(GetType(tPrevadzka), "EcoSunDataRes", "PravaWrite", "Práva zápis")>
-    Public Property iPravaWrite As String Implements iOpravnenia.PravaWrite
+    Public Property iPravaWrite As String Implements iOpravnenia.iPravaWrite
         Get
             Return _PravaWrite
         End Get

@@ -29,7 +29,7 @@ Public Class tTitul
     <Indexed>
     <DXDisplayNameAttribute(GetType(tTitul), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
     <GroupFieldAttribute("Systémové polia")>
-    Public Property iPoradieRiadku As Decimal Implements iPoradie.PoradieRiadku
+    Public Property iPoradieRiadku As Decimal Implements iPoradie.iPoradieRiadku
         Get
             Return _PoradieRiadku
         End Get

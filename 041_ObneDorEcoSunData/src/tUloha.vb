@@ -152,7 +152,7 @@ Public Class tUloha
 
     Private _PravaRead As String
     <GroupField("Oprávnenia"), DXDisplayName(GetType(tUloha), "EcoSunDataRes", "Pro_tUloha_PravaRead_PravaCitanie_Caption", "Práva čítanie"), Size(40), DevExpress.Xpo.Indexed()>
-    Public Overloads Property iPravaRead As String
+    Public Overloads Property iPravaRead As String Implements iOpravnenia.iPravaRead
         Get
             Return _PravaRead
         End Get
@@ -162,7 +162,7 @@ Public Class tUloha
     End Property
     Private _PravaDelete As String
     <GroupField("Oprávnenia"), DXDisplayName(GetType(tUloha), "EcoSunDataRes", "Pro_tUloha_PravaDelete_PravaVymaz_Caption", "Práva výmaz"), Size(40)>
-    Public Overloads Property iPravaDelete As String
+    Public Overloads Property iPravaDelete As String Implements iOpravnenia.iPravaDelete
         Get
             Return _PravaDelete
         End Get
@@ -172,7 +172,7 @@ Public Class tUloha
     End Property
     Private _PravaWrite As String
     <GroupField("Oprávnenia"), DXDisplayName(GetType(tUloha), "EcoSunDataRes", "Pro_tUloha_PravaWrite_PravaZapis_Caption", "Práva zápis"), Size(40)>
-    Public Overloads Property iPravaWrite As String
+    Public Overloads Property iPravaWrite As String Implements iOpravnenia.iPravaWrite
         Get
             Return _PravaWrite
         End Get

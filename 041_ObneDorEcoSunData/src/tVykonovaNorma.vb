@@ -72,7 +72,7 @@ Public Class tVykonovaNorma
     ''' <summary>PoradoveCislo - interná premenná pre iPoradie, prepojené na iPoradieRiadku</summary>
     <DXDisplayName(GetType(tVykonovaNorma), "EcoSunDataRes", "PoradoveCislo", "P.č.")>
     <Indexed>
-    Public Property iPoradieRiadku As Decimal Implements iPoradie.PoradoveCislo
+    Public Property iPoradieRiadku As Decimal Implements iPoradie.iPoradieRiadku
         Get
             Return _poradoveCislo
         End Get

@@ -482,7 +482,7 @@ Public Class tWfs
     Indexed(),
     DXDisplayName(GetType(tOrganizacia), "EcoSunDataRes", "Pro_tWfs_PravaRead_PravaCitanie_Caption", "Práva čítanie"),
     GroupField("Oprávnenia")>
-    Public Property iPravaRead As String Implements iOpravnenia.PravaRead
+    Public Property iPravaRead As String Implements iOpravnenia.iPravaRead
         Get
             Return _PravaRead
         End Get
@@ -495,7 +495,7 @@ Public Class tWfs
     <Size(40),
     DXDisplayName(GetType(tOrganizacia), "EcoSunDataRes", "Pro_tWfs_PravaWrite_PravaZapis_Caption", "Práva zápis"),
     GroupField("Oprávnenia")>
-    Public Property iPravaWrite As String Implements iOpravnenia.PravaWrite
+    Public Property iPravaWrite As String Implements iOpravnenia.iPravaWrite
         Get
             Return _PravaWrite
         End Get
@@ -508,7 +508,7 @@ Public Class tWfs
     <Size(40),
     DXDisplayName(GetType(tOrganizacia), "EcoSunDataRes", "Pro_tWfs_PravaDelete_PravaVymaz_Caption", "Práva výmaz"),
     GroupField("Oprávnenia")>
-    Public Property iPravaDelete As String Implements iOpravnenia.PravaDelete
+    Public Property iPravaDelete As String Implements iOpravnenia.iPravaDelete
         Get
             Return _PravaDelete
         End Get

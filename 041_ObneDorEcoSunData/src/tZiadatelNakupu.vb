@@ -16,7 +16,7 @@ Public Class tZiadatelNakupu
     ''' </summary>
     <GroupField("Systémové polia"),
     DXDisplayName(GetType(tZiadatelNakupu), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
-    <Indexed> Public Property iPoradieRiadku() As Decimal Implements iPoradie.iPoradie
+    <Indexed> Public Property iPoradieRiadku() As Decimal Implements iPoradie.iPoradieRiadku
         Get
             Return _PoradieRiadku
         End Get
