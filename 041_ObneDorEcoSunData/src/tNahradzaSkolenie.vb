@@ -1,7 +1,6 @@
 Imports System.ComponentModel
 Imports DevExpress.Xpo
 Imports System
-Imports System.ComponentModel.DataAnnotations
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 

@@ -1,6 +1,5 @@
 Imports DevExpress.Xpo
 Imports System
-Imports System.ComponentModel.DataAnnotations
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 

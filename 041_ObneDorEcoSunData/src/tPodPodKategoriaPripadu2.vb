@@ -20,7 +20,7 @@ Public Class tPodPodKategoriaPripadu2
     <Indexed>
     <DXDisplayName(GetType(tPodPodKategoriaPripadu2), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
     <Fw.Data.GroupField("Systémové polia")>
-    Public Property iPoradieRiadku As Decimal Implements Fw.Data.iPoradie.PoradieRiadku
+    Public Property iPoradieRiadku As Decimal Implements Fw.Data.iPoradie.iPoradieRiadku
         Get
             Return _PoradieRiadku
         End Get

@@ -1,7 +1,6 @@
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Data
 Imports DevExpress.Data.Filtering
-Imports System.ComponentModel.DataAnnotations
 Imports ObneDor.Fw.Base
 Imports System.ComponentModel
 
