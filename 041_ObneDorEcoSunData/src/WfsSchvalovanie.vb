@@ -54,7 +54,7 @@ Public Class WfsSchvalovanie
         ' holds the body and PredmetTela the subject. Posli takes them in that order.
         getTeloAPredmetSablonyVyjazdu(lVyjazd, PredmetEmailu, PredmetTela, False, lPostSablona, rocny)
         Dim res = MailyEcoSun.Posli(MailKomu, komuPoslatKopia, {mailOdosielatela, "faktury@firma.example"}, PredmetTela, PredmetEmailu, Fw.Base.eMailyFormatTela.HTML, Fw.Base.eMailySposobOdoslania.BezDat, lPrilohy)
-        If res.Item1 Then
+        If res Then
             ' Count is the number of recipient addresses, which is 1 when the global address is
             ' set.
             output.WriteLine("Emaily s výkazom boli úspešne odoslaný počtu osob: " + CStr(MailKomu.Count))

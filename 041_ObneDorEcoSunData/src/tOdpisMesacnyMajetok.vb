@@ -339,6 +339,7 @@ Partial Public Class tOdpisMesacnyMajetok
         End Get
     End Property
 
+    Private _Kontacie As XPCollectionSun(Of tKontacia)
     Public ReadOnly Property Kontacie() As XPCollectionSun(Of tKontacia)
         Get
             ' Created on first use and then shared by every later call. Each posting built for

@@ -85,7 +85,7 @@ Public Class tVyrobnyPrikazPolValidator : Inherits ValidatorBase
     ''' </summary>
     Public Class ValidaciaDeleteDoklad : Inherits ValidaciaDelete
         Public Sub New()
-            PropertyName = NameOf(Deleted_FS)
+            PropertyName = "Deleted_FS"
             TypChyby = DXErrorProvider.ErrorType.Critical
         End Sub
 

@@ -126,7 +126,7 @@ Public Class tVyrobnyPrikazValidator : Inherits ValidatorBase
     ''' </summary>
     Public Class ValidaciaDeleteDoklad : Inherits ValidaciaDelete
         Public Sub New()
-            PropertyName = NameOf(Deleted_FS)
+            PropertyName = "Deleted_FS"
             TypChyby = DXErrorProvider.ErrorType.Critical
         End Sub
 
