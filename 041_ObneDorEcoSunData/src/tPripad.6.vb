@@ -391,7 +391,7 @@ Partial Public Class tPripad
         ' This only lifts an existing save ban. The responsible user, and with AldeRix any user
         ' listed in DalsiZodpovedni, may save again.
         If ZakazanySave Then
-            If Uow.DajOpravnenieAgenda(Me, Me.GetType, eOpravnenieAgendaCo.Zapis) = eOpravnenieAgendaUzivatel.Plne Then
+            If Uow.DajOpravnenieAgenda(Me, Me.GetType, eOpravnenieAgendaCo.Zapis, Nothing) = eOpravnenieAgendaUzivatel.Plne Then
             Else
                 If Not Zodpovedny Is Nothing AndAlso Zodpovedny.Oid.Equals(Uow.AplikaciaData.AktualnyUzivatel.Oid) Then
                     ZakazanySave = False

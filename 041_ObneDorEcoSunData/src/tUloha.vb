@@ -2302,7 +2302,7 @@ Public Class tUloha
         MyBase.MaOpravnenieNaDeleteZapis()
         NastavenySaveDelete = True
         If Me.ZakazanySave Then
-            If Not Uow.DajOpravnenieAgenda(Me, Me.GetType, eOpravnenieAgendaCo.Vymaz_zaznamu) = eOpravnenieAgendaUzivatel.Zakazane Then
+            If Not Uow.DajOpravnenieAgenda(Me, Me.GetType, eOpravnenieAgendaCo.Vymaz_zaznamu, Nothing) = eOpravnenieAgendaUzivatel.Zakazane Then
                 If JeZodpovednyAleboDalsiZodpovedny() Then Me.ZakazanySave = False
             End If
         End If
