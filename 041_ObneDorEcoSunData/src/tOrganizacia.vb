@@ -1340,7 +1340,7 @@ Public Class tOrganizacia
 
         ' A record is queued for the API only when the sync preconditions hold and the state is
         ' Ziadny at this point. New records get NovyZaznam and existing ones get Zmeneny.
-        If MamPlatneDataPreApiSynchronizaciu() And StavOdoslatDoAPI = eStavOdoslatDoAPI.Ziadny Then StavOdoslatDoAPI = If(NovyZaznam, eStavOdoslatDoAPI.NovyZaznam, eStavOdoslatDoAPI.Zmeneny)
+        If MamPlatneDataPreApiSynchronizaciu() And StavOdoslatDoAPI = eStavOdoslatDoAPI.Ziadny Then StavOdoslatDoAPI = If(NovyZaznam, eStavOdoslatDoAPI.DataVytvorene, eStavOdoslatDoAPI.DataZmenene)
         Dim lPlatnyFormatIco As Boolean
         ' IDs are generated only for new records under Pelvino. Whether the invoice address state
         ' is CZE selects both the number series and the document type assignment below.

@@ -361,7 +361,7 @@ Public Class tOssVykaz : Inherits XpoEcoSunRocna
         Get
             If _Napocet Is Nothing Then
                 Select Case Me.VerziaOssV
-                    Case eVerziaOssV.NeurcenaVerzia
+                    Case eVerziaOssV.PlatnyOd_2021_10
                         _Napocet = New OssVykaz_2021_10(Me.oAplikaciaData, Me)
                     Case Else
 

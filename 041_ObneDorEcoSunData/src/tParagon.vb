@@ -1452,7 +1452,7 @@ Public Class tParagon
 		' NeDef keeps the workstation setting.
 		If AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Dates AndAlso (Me.CenyNaKarte?.OidSkladu <> Guid.Empty) Then
 			Dim Data As tSklad = (From s In New XPQuery(Of tSklad)(Uow) Where s.Oid = Me.CenyNaKarte.OidSkladu).FirstOrDefault()
-			If Data IsNot Nothing AndAlso Data.AkaCena <> eAkaCenaTyp.NeDef Then Vysledok = Data.AkaCena
+			If Data IsNot Nothing AndAlso Data.AkaCena <> eAkaCenaTyp.Podľa_vyd_miesta Then Vysledok = Data.AkaCena
 		End If
 
 		Return Vysledok

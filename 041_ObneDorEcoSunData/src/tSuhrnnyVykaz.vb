@@ -400,7 +400,7 @@ Public Class tSuhrnnyVykaz
                 ' Napocet Nothing. Changing VerziaSV later does not replace an instance that
                 ' was already created.
                 Select Case VerziaSV
-                    Case eVerziaSV.SV_2014_10
+                    Case eVerziaSV.PlatnyOd_2014_10
                         _Napocet = New SuhrnnyVykaz_2014_10(oAplikaciaData, Me)
                 End Select
             End If

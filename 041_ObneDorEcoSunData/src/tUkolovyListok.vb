@@ -691,7 +691,7 @@ Partial Public Class tUkolovyListok
         If (Typ = eTypUkolovehoListka.SkenovanyPopriVyrabaniVRealnomCase) Then
 
             If (propertyName = "Typ") Then
-                If NovyZaznam AndAlso CInt(newValue) = eTypUkolovehoListka.SkenovanyZoSkladu Then
+                If NovyZaznam AndAlso CInt(newValue) = eTypUkolovehoListka.SkenovanyPopriVyrabaniVRealnomCase Then
                     Datum = Nothing
                 End If
             End If

@@ -176,7 +176,7 @@ Public Class tVyrobnyPrikazPol
 				' Components whose catalog character is Dopravné are never checked against
 				' stock.
 				Select Case komponentar.Komponent?.Katalog?.Charakter
-					Case eCharakterKarty.Dopravné
+					Case eCharakterKarty.Neskladová
 						Continue For
 				End Select
 

@@ -1065,7 +1065,7 @@ Public Class tWfs
             ' Pozdržané to Pozdržané, and anything else that got past the check above
             ' (Zamietnuté or a delete) to Neschválené. On delete, it is then overwritten with
             ' Žiadny.
-            zrd.StavSchvalenia = If(Stav = eWfsStav.Schválené, eWfsStavZaznamu.Schválené, If(Stav = eWfsStav.Pozdržané, eWfsStavZaznamu.Pozdržané, eWfsStavZaznamu.Neschválené))
+            zrd.StavSchvalenia = If(Stav = eWfsStav.Schválené, eWfsStavZaznamu.Schválené, If(Stav = eWfsStav.Pozdržané, eWfsStavZaznamu.Pozdržané, eWfsStavZaznamu.Zamietnuté))
             If IsDeleted Or priMazani Then
                 zrd.StavSchvalenia = eWfsStavZaznamu.Žiadny
             End If

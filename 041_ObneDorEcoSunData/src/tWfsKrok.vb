@@ -364,7 +364,7 @@ Public Class tWfsKrok
         Dim ukonyPole = Ukony.ToArray
         ' Any human or automatic reaction already recorded means the decision is under way. That
         ' returns NeuplatnujeSa, not Preskocene.
-        If ukonyPole.Any(Function(u) u.Reakcia <> eWfsReakcia.Žiadna OrElse u.Ukonceny OrElse u.UkoncenyAutomatom OrElse u.ReakciaAutomat <> eWfsReakcia.Žiadna) Then Return eWfsAutomatRalrarexVysledok.NeuplatnujeSa
+        If ukonyPole.Any(Function(u) u.Reakcia <> eWfsReakcia.Nereagoval OrElse u.Ukonceny OrElse u.UkoncenyAutomatom OrElse u.ReakciaAutomat <> eWfsReakcia.Nereagoval) Then Return eWfsAutomatRalrarexVysledok.NeuplatnujeSa
         If DefiniciaKrok Is Nothing OrElse ukonyPole.Length = 0 Then Return eWfsAutomatRalrarexVysledok.Preskocene
         ' A task without a deadline blocks automatic approval. VyrobUkon sets
         ' DatumPredpoklUkoncenia only when DniAutomatickyUkoncit > 0.
@@ -696,7 +696,7 @@ Public Class tWfsKrok
         If lWfsUkon.Stav = eWfsStav.Prebieha Then
             text = String.Format("{0} - {1}", My.Resources.Pro_tWfsKrok_Nereagoval, lWfsUkon.Schvalovatel.CeleMeno)
         Else
-            If lWfsUkon.ReakciaAutomat <> eWfsReakcia.Žiadna Then
+            If lWfsUkon.ReakciaAutomat <> eWfsReakcia.Nereagoval Then
                 text = String.Format(My.Resources.Pro_tWfsKrok_01Automat, lWfsUkon.DatumSchvalenia.ToString("dd.MM.yyyy HH:mm"), If(System.Threading.Thread.CurrentThread.CurrentUICulture.TwoLetterISOLanguageName = "en", CType(New EnumConverterFwData, EnumConverterBase).Format(String.Empty, lWfsUkon.Stav), lWfsUkon.Stav.ToString))
             Else
                 text = String.Format("{0} - {1} - {2}", lWfsUkon.DatumSchvalenia.ToString("dd.MM.yyyy HH:mm"), If(System.Threading.Thread.CurrentThread.CurrentUICulture.TwoLetterISOLanguageName = "en", CType(New EnumConverterFwData, EnumConverterBase).Format(String.Empty, lWfsUkon.Stav), lWfsUkon.Stav.ToString), lWfsUkon.Schvalovatel.CeleMeno)
