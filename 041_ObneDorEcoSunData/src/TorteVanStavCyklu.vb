@@ -18,4 +18,9 @@ Public Enum TorteVanStavCyklu
     ''' zamykanie boxu, kedy je definitívne v cykle hotové
     ''' </summary>
     Ukonceny
+
+    ''' <summary>
+    ''' Written from its caller (TorteVanVypocet): the cycle runs without printing labels.
+    ''' </summary>
+    Bez_tlace
 End Enum

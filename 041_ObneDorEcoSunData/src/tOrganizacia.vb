@@ -19,6 +19,14 @@ Public Class tOrganizacia
     Inherits tOrganizaciaBase
     Implements iOpravnenia, iSchvalovanie
 
+    ''' <summary>
+    ''' Written from their callers (Peppol.PeppolExportImport, DataSpolfunEcoSun.2 build criteria with them): the names
+    ''' of the key, name and organisation-ID columns.
+    ''' </summary>
+    Public Const C_Oid As String = "Oid"
+    Public Const FLD_Nazov As String = "Nazov"
+    Public Const FLD_IdOrganizacie As String = "IdOrganizacie"
+
 
     Protected Const STR_Trzby = "Tržby a saldo"
     Protected Const STR_Zavazky = "Zavazky"

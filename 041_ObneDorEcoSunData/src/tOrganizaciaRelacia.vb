@@ -15,6 +15,13 @@ Imports ObneDor.Fw.Data
 <DeferredDeletion(False)>
 Public Class tOrganizaciaRelacia
     Inherits XpoEcoSunRocna
+
+    ''' <summary>
+    ''' Written from their callers (Peppol.PeppolExportImport builds its criteria with them): the names of the
+    ''' organisation and catalogue-number columns.
+    ''' </summary>
+    Public Const C_Organizacia As String = "Organizacia"
+    Public Const C_KatalogoveCislo As String = "KatalogoveCislo"
     <NonPersistent>
     Public Shared EditForm As Type
     <NonPersistent>

@@ -177,6 +177,38 @@ Partial Public Class tUkolovyListok
         End Set
     End Property
     Private _vyrobok As tKatalog
+
+    ''' <summary>
+    ''' Written from their callers (ArchivaciaSkenovanychUkolovychListkov copies them into tUkolovyListokArchiv, which
+    ''' holds the same three; 002 EditUkolovyListok edits them): price, minutes and quantity of the Husler work.
+    ''' </summary>
+    Private _cenaHusler As Decimal
+    Private _minutyHusler As Decimal
+    Private _mnozstvoHusler As Decimal
+    Public Property CenaHusler As Decimal
+        Get
+            Return _cenaHusler
+        End Get
+        Set(value As Decimal)
+            SetPropertyValue(Of Decimal)("CenaHusler", _cenaHusler, value)
+        End Set
+    End Property
+    Public Property MinutyHusler As Decimal
+        Get
+            Return _minutyHusler
+        End Get
+        Set(value As Decimal)
+            SetPropertyValue(Of Decimal)("MinutyHusler", _minutyHusler, value)
+        End Set
+    End Property
+    Public Property MnozstvoHusler As Decimal
+        Get
+            Return _mnozstvoHusler
+        End Get
+        Set(value As Decimal)
+            SetPropertyValue(Of Decimal)("MnozstvoHusler", _mnozstvoHusler, value)
+        End Set
+    End Property
     <DXDisplayNameAttribute(GetType(tUkolovyListok), "EcoSunDataRes", "Operacia", "Operácia VN")>
     <Persistent("Operacia")>
     Public Property OperaciaVN() As tVykonovaNorma
