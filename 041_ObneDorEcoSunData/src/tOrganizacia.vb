@@ -19,6 +19,14 @@ Public Class tOrganizacia
     Inherits tOrganizaciaBase
     Implements iOpravnenia, iSchvalovanie
 
+    ''' <summary>
+    ''' Written from their callers (Peppol.PeppolExportImport, DataSpolfunEcoSun.2 build criteria with them): the names
+    ''' of the key, name and organisation-ID columns.
+    ''' </summary>
+    Public Const C_Oid As String = "Oid"
+    Public Const FLD_Nazov As String = "Nazov"
+    Public Const FLD_IdOrganizacie As String = "IdOrganizacie"
+
 
     Protected Const STR_Trzby = "Tržby a saldo"
     Protected Const STR_Zavazky = "Zavazky"
@@ -971,9 +979,9 @@ Public Class tOrganizacia
             Dim vystup = (From Cenniky In New XPQuery(Of tCennik)(Session)
                 Join CenikOrgan In New XPQuery(Of tCennikOrganizacia)(Session)
                     On Cenniky.Oid Equals CenikOrgan.Cennik.Oid
-                      Where CenikOrgan.Organizacia = Oid And Cenniky.Mena Is Nothing _
-                                              And Cenniky.Typ = eTypCennika.Organizacie _
-                                              And (Cenniky.Platnost = eStavCennika.NesplnaPodmienkyHladania Or (Cenniky.Platnost = eStavCennika.Automaticky AndAlso Cenniky.DatumOd.Date <= Today.Date AndAlso Cenniky.DatumDo.Date >= Today.Date)
+                      Where CenikOrgan.Organizacia.Oid = Oid And Cenniky.Mena Is Nothing _
+                                              And Cenniky.Typ = tCennik.eTypCennika.Na_zákazníka _
+                                              And (Cenniky.Platnost = tCennik.ePlatnost.Platný Or (Cenniky.Platnost = tCennik.ePlatnost.Platný_Od_Do AndAlso Cenniky.DatumOd.Date <= Today.Date AndAlso Cenniky.DatumDo.Date >= Today.Date)
                                                 )
                    Select Cenniky).ToList()
 
@@ -987,7 +995,7 @@ Public Class tOrganizacia
                 cennikCriteria = cennikCriteria.Substring(0, cennikCriteria.Length - 1)
             End If
 
-            Dim model = New XPServerCollectionSourceSun(Session, GetType(tCennikPolozka), CriteriaOperator.Parse($"{tCennikPolozka.Fields.Cennik.PropertyName} IN ({cennikCriteria})"), False)
+            Dim model = New XPServerCollectionSourceSun(Session, GetType(tCennikPolozka), CriteriaOperator.Parse($"{NameOf(tCennikPolozka.Cennik)} IN ({cennikCriteria})"), False)
             Return model
         End Get
     End Property
@@ -1015,16 +1023,16 @@ Public Class tOrganizacia
     <DevExpress.Xpo.Size(40)>
     <DXDisplayName(GetType(tOrganizacia), "EcoSunDataRes", "PravaDelete", "Práva výmaz")>
     <GroupField("Oprávnenia")>
-    Public Property iPravaDelete As String Implements iOpravnenia.PravaDelete
+    Public Property iPravaDelete As String Implements iOpravnenia.iPravaDelete
     <DevExpress.Xpo.Size(40)>
     <DevExpress.Xpo.Indexed()>
     <DXDisplayName(GetType(tOrganizacia), "EcoSunDataRes", "PravaRead", "Práva čítanie")>
     <GroupField("Oprávnenia")>
-    Public Property iPravaRead As String Implements iOpravnenia.PravaRead
+    Public Property iPravaRead As String Implements iOpravnenia.iPravaRead
     <DevExpress.Xpo.Size(40)>
     <DXDisplayName(GetType(tOrganizacia), "EcoSunDataRes", "PravaWrite", "Práva zápis")>
     <GroupField("Oprávnenia")>
-    Public Property iPravaWrite As String Implements iOpravnenia.PravaWrite
+    Public Property iPravaWrite As String Implements iOpravnenia.iPravaWrite
 
 
     <DXDisplayName(GetType(tOrganizacia), "EcoSunDataRes", "DanovyUrad", "Daňový úrad")>
@@ -1340,7 +1348,7 @@ Public Class tOrganizacia
 
         ' A record is queued for the API only when the sync preconditions hold and the state is
         ' Ziadny at this point. New records get NovyZaznam and existing ones get Zmeneny.
-        If MamPlatneDataPreApiSynchronizaciu() And StavOdoslatDoAPI = eStavOdoslatDoAPI.Ziadny Then StavOdoslatDoAPI = If(NovyZaznam, eStavOdoslatDoAPI.NovyZaznam, eStavOdoslatDoAPI.Zmeneny)
+        If MamPlatneDataPreApiSynchronizaciu() And StavOdoslatDoAPI = eStavOdoslatDoAPI.Ziadny Then StavOdoslatDoAPI = If(NovyZaznam, eStavOdoslatDoAPI.DataVytvorene, eStavOdoslatDoAPI.DataZmenene)
         Dim lPlatnyFormatIco As Boolean
         ' IDs are generated only for new records under Pelvino. Whether the invoice address state
         ' is CZE selects both the number series and the document type assignment below.

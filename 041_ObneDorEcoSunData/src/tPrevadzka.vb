@@ -1,7 +1,6 @@
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Data
 Imports DevExpress.Data.Filtering
-Imports System.ComponentModel.DataAnnotations
 Imports ObneDor.Fw.Base
 Imports System.ComponentModel
 
@@ -75,7 +74,7 @@ Public Class tPrevadzka
     <Size(40)>
     <GroupField("Oprávnenia")>
     <DXDisplayName(GetType(tPrevadzka), "EcoSunDataRes", "PravaWrite", "Práva výmaz")>
-    Public Property iPravaDelete As String Implements iOpravnenia.PravaDelete
+    Public Property iPravaDelete As String Implements iOpravnenia.iPravaDelete
         Get
             Return _PravaDelete
         End Get
@@ -93,7 +92,7 @@ Public Class tPrevadzka
     <Indexed>
     <GroupField("Oprávnenia")>
     <DXDisplayName(GetType(tPrevadzka), "EcoSunDataRes", "PravaWrite", "Práva čítanie")>
-    Public Property iPravaRead As String Implements iOpravnenia.PravaRead
+    Public Property iPravaRead As String Implements iOpravnenia.iPravaRead
         Get
             Return _PravaRead
         End Get
@@ -105,7 +104,7 @@ Public Class tPrevadzka
     <Size(40)>
     <GroupField("Oprávnenia")>
     <DXDisplayName(GetType(tPrevadzka), "EcoSunDataRes", "PravaWrite", "Práva zápis")>
-    Public Property iPravaWrite As String Implements iOpravnenia.PravaWrite
+    Public Property iPravaWrite As String Implements iOpravnenia.iPravaWrite
         Get
             Return _PravaWrite
         End Get

@@ -128,11 +128,30 @@ Partial Public Class tPripad
 
     Protected Overrides Sub OnDeleting()
         MyBase.OnDeleting()
-        If UlohyAll IsNot Nothing Then UlohyAll.NoSecurity = True 'toto je bug nutne kontrolova ci nema bi null aj novy commit na devexpres
+        If Ulohy IsNot Nothing Then Ulohy.NoSecurity = True 'toto je bug nutne kontrolova ci nema bi null aj novy commit na devexpres
 
         Me.UzavritKalendarovuPolozkuPripad()
         Me.UzavritKalendar()
 
+    End Sub
+
+    ''' <summary>
+    ''' Written from its caller (OnDeleting): the case's own calendar items (PolozkyKalendar) are deleted
+    ''' with the case.
+    ''' </summary>
+    Private Sub UzavritKalendarovuPolozkuPripad()
+        For Each lPolozka As tPripadKalendar In PolozkyKalendar.Cast(Of tPripadKalendar)().ToList()
+            lPolozka.Delete()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Written from its caller (OnDeleting): the case's tasks are taken out of the calendar (tUloha.Kalendar).
+    ''' </summary>
+    Private Sub UzavritKalendar()
+        For Each lUloha As tUloha In Ulohy.Cast(Of tUloha)().ToList()
+            If lUloha.Kalendar Then lUloha.Kalendar = False
+        Next
     End Sub
     Public Overrides Sub VypniAgregovaneKriteria()
         MyBase.VypniAgregovaneKriteria()
@@ -319,7 +338,7 @@ Indexed(), GroupField("Príznaky")>
         End Get
     End Property
 
-    <Association(сПроект_tBilancia)>
+    <Association("Pripad-Bilancia")>
     Public ReadOnly Property Bilancia As XPCollectionSun(Of tBilancia) Implements iBilancia.Bilancia
         Get
             Return CType(GetCollection(Of tBilancia)(NameOf(Bilancia)), XPCollectionSun(Of tBilancia))
@@ -465,7 +484,7 @@ Indexed(), GroupField("Príznaky")>
     ''' updated, and a new one is created only when none exists.
     ''' </summary>
     Private Sub AktualizujPolozkuKalendar(lEPolozkaTypDatumPoziadavky As ePolozkaTyp,
-                                          datum_od, datum_do)
+                                          datum_od As Object, datum_do As Object)
         Dim lExists = False
         If datum_od IsNot Nothing And datum_do IsNot Nothing Then
 

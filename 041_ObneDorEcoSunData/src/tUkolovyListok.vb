@@ -177,6 +177,38 @@ Partial Public Class tUkolovyListok
         End Set
     End Property
     Private _vyrobok As tKatalog
+
+    ''' <summary>
+    ''' Written from their callers (ArchivaciaSkenovanychUkolovychListkov copies them into tUkolovyListokArchiv, which
+    ''' holds the same three; 002 EditUkolovyListok edits them): price, minutes and quantity of the Husler work.
+    ''' </summary>
+    Private _cenaHusler As Decimal
+    Private _minutyHusler As Decimal
+    Private _mnozstvoHusler As Decimal
+    Public Property CenaHusler As Decimal
+        Get
+            Return _cenaHusler
+        End Get
+        Set(value As Decimal)
+            SetPropertyValue(Of Decimal)("CenaHusler", _cenaHusler, value)
+        End Set
+    End Property
+    Public Property MinutyHusler As Decimal
+        Get
+            Return _minutyHusler
+        End Get
+        Set(value As Decimal)
+            SetPropertyValue(Of Decimal)("MinutyHusler", _minutyHusler, value)
+        End Set
+    End Property
+    Public Property MnozstvoHusler As Decimal
+        Get
+            Return _mnozstvoHusler
+        End Get
+        Set(value As Decimal)
+            SetPropertyValue(Of Decimal)("MnozstvoHusler", _mnozstvoHusler, value)
+        End Set
+    End Property
     <DXDisplayNameAttribute(GetType(tUkolovyListok), "EcoSunDataRes", "Operacia", "Operácia VN")>
     <Persistent("Operacia")>
     Public Property OperaciaVN() As tVykonovaNorma
@@ -691,7 +723,7 @@ Partial Public Class tUkolovyListok
         If (Typ = eTypUkolovehoListka.SkenovanyPopriVyrabaniVRealnomCase) Then
 
             If (propertyName = "Typ") Then
-                If NovyZaznam AndAlso CInt(newValue) = eTypUkolovehoListka.SkenovanyZoSkladu Then
+                If NovyZaznam AndAlso CInt(newValue) = eTypUkolovehoListka.SkenovanyPopriVyrabaniVRealnomCase Then
                     Datum = Nothing
                 End If
             End If
@@ -921,6 +953,19 @@ Partial Public Class tUkolovyListok
     Public CasZaZmenuPred As Integer
     <NonPersistent()>
     Public CasKonfiguracia As Integer
+
+    ''' <summary>
+    ''' Written from its callers (tUkolovyListokValidator, 002 EditUkolovyListokNortevik): which of the two
+    ''' times CasKonfiguracia requires. Ine (no time set yet) needs at least one of them.
+    ''' </summary>
+    Public Enum eCasKonfiguracia
+        Ine = 0
+        iba_Zmena = 1
+        iba_Operacia = 2
+        ZiadnyCas = Ine
+        CasZmeny = iba_Zmena
+        CasOperacie = iba_Operacia
+    End Enum
     <NonPersistent()>
     Public CasPrestojePred As Integer
 

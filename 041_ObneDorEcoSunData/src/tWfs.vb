@@ -482,7 +482,7 @@ Public Class tWfs
     Indexed(),
     DXDisplayName(GetType(tOrganizacia), "EcoSunDataRes", "Pro_tWfs_PravaRead_PravaCitanie_Caption", "Práva čítanie"),
     GroupField("Oprávnenia")>
-    Public Property iPravaRead As String Implements iOpravnenia.PravaRead
+    Public Property iPravaRead As String Implements iOpravnenia.iPravaRead
         Get
             Return _PravaRead
         End Get
@@ -495,7 +495,7 @@ Public Class tWfs
     <Size(40),
     DXDisplayName(GetType(tOrganizacia), "EcoSunDataRes", "Pro_tWfs_PravaWrite_PravaZapis_Caption", "Práva zápis"),
     GroupField("Oprávnenia")>
-    Public Property iPravaWrite As String Implements iOpravnenia.PravaWrite
+    Public Property iPravaWrite As String Implements iOpravnenia.iPravaWrite
         Get
             Return _PravaWrite
         End Get
@@ -508,7 +508,7 @@ Public Class tWfs
     <Size(40),
     DXDisplayName(GetType(tOrganizacia), "EcoSunDataRes", "Pro_tWfs_PravaDelete_PravaVymaz_Caption", "Práva výmaz"),
     GroupField("Oprávnenia")>
-    Public Property iPravaDelete As String Implements iOpravnenia.PravaDelete
+    Public Property iPravaDelete As String Implements iOpravnenia.iPravaDelete
         Get
             Return _PravaDelete
         End Get
@@ -1065,7 +1065,7 @@ Public Class tWfs
             ' Pozdržané to Pozdržané, and anything else that got past the check above
             ' (Zamietnuté or a delete) to Neschválené. On delete, it is then overwritten with
             ' Žiadny.
-            zrd.StavSchvalenia = If(Stav = eWfsStav.Schválené, eWfsStavZaznamu.Schválené, If(Stav = eWfsStav.Pozdržané, eWfsStavZaznamu.Pozdržané, eWfsStavZaznamu.Neschválené))
+            zrd.StavSchvalenia = If(Stav = eWfsStav.Schválené, eWfsStavZaznamu.Schválené, If(Stav = eWfsStav.Pozdržané, eWfsStavZaznamu.Pozdržané, eWfsStavZaznamu.Zamietnuté))
             If IsDeleted Or priMazani Then
                 zrd.StavSchvalenia = eWfsStavZaznamu.Žiadny
             End If
