@@ -181,14 +181,6 @@ Partial Public Class SocPoistService
             Public Property cisloDokumentuEzu As String
         End Class
 
-        Partial Public Class Info
-
-            Public Property statusKod As Integer
-            Public Property trvanieMs As Integer
-            Public Property errorKod As String
-            Public Property errorSprava As String
-        End Class
-
     End Class
 
 End Class

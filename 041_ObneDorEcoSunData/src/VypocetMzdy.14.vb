@@ -10,7 +10,6 @@ Partial Public Class VypocetMzdy
     Private Const PamCas_SprevadzanieClenaRodiny As Integer = 15
     Private Const PamCas_SkolskeVolno As Integer = 17
 
-    Public ReadOnly Property PamNastaveniaGlobal As tNastaveniaPamGlobal
 
     ''' <summary>
     ''' Returns lBonus plus this child's bonus. Each call also appends one PamRodinaVypocet record

@@ -154,7 +154,7 @@ Partial Public Class VypocetMzdy
 
 #Region "Deklaracie premennych"
 
-    Enum MaxZrazky
+    Enum enumMaxZrazky
         Nezveding
         Zvedenie
     End Enum

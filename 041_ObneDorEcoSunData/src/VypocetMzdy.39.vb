@@ -9,6 +9,58 @@ Partial Public Class VypocetMzdy
     Implements IDisposable
 
     Partial Public Structure PamMzdyVypocet
+        ' Backing fields of the properties below (as in 043 EcoSun/Data/Pam/VypocetMzdy.33.vb).
+        Private _DniNemPoistSpoluZaPracPomery As Integer
+        Private _DniZdravotnePoistenie As Integer
+        Private _DopocetDoMinPreZPZnec As Decimal
+        Private _IpOdvodZamestnavatelPot As Decimal
+        Private _KalendarneDniCelkom2 As Decimal
+        Private _KumulatinveCiastkaKPC As Decimal
+        Private _KumulativneHodinyKPC As Decimal
+        Private _MesiacNepravid_6 As Integer
+        Private _NadcasHodEvidencia As Decimal
+        Private _NejdeDoVykazuZP As Boolean
+        Private _NovyDBmaxCiastky As Decimal
+        Private _NovyDBzCZD As Decimal
+        Private _NpOdvodZamestnavatelPot As Decimal
+        Private _OOP_StudentDochodca As Boolean
+        Private _OdpracDni2 As Decimal
+        Private _OdpracHodiny2 As Decimal
+        Private _OdvodyNepravidelnyPrijem As Integer
+        Private _OslobodeneZP13Plat As Decimal
+        Private _OslobodeneZP14Plat As Decimal
+        Private _OtcovskeBezDavky As Decimal
+        Private _OtcovskeMaterske As Decimal
+        Private _OtcovskeNepravidDatum As DateTime
+        Private _OtcovskeNepravidelny As Boolean
+        Private _OtcovskePlatiSP As Boolean
+        Private _Otcovske_Materske As Integer
+        Private _PfpOdvodZamestnavatelPot As Decimal
+        Private _PocetDetiPreDB As Integer
+        Private _PoistenieOd As Date
+        Private _PoistenieOdKoniec As Date
+        Private _PoslednyDatumKPC As Date
+        Private _PovodneOdvodNepravidelnyPrijem As Integer
+        Private _PovodnyVypocetDB As Decimal
+        Private _PracDniPrePracUrazMaterske As Integer
+        Private _PravdepodobnyDVZ As Decimal
+        Private _PrecerpanaDovZrazene As Decimal
+        Private _PrecerpanaDovolenka As Decimal
+        Private _PrepRocMaxDniPlateneVolno As Decimal
+        Private _PrepRocMaxDniSCR As Decimal
+        Private _PrepRocMaxDniSCR14dni As Decimal
+        Private _PvnOdvodZamestnavatelPot As Decimal
+        Private _RfsOdvodZamestnavatelPot As Decimal
+        Private _RokNepravid_6 As Integer
+        Private _SpOdvodZamestnavatelPot As Decimal
+        Private _SposobVypoctuDB As enumSposobVypoctuDB
+        Private _VZSocPoistZtelPotravin As Decimal
+        Private _VyluceneKalendarneDni2 As Decimal
+        Private _VymeriavaciZaklad2 As Decimal
+        Private _VymeriavaciZakladPreDB As Decimal
+        Private _VymeskaneHodiny As Decimal
+        Private _ZamesSutazZdanena As Decimal
+
         ''' <summary>
         ''' Hodnota udava, kolko hodin podla uvazku zamestnanca ma odpracovat - tzv. otcovske-materske, podla toho sa urcuje sadzba, ktoru musi zamestnavatel nahradit, ak to nema zamestnanec vyplatene v ramci priemeru
         ''' </summary>
