@@ -173,7 +173,7 @@ Partial Public Class VypocetMzdy
 
         Dim lPamKmen As tPamKmen
 
-        lPamKmen = lEditUow.FindObject(Of tPamKmen)(CriteriaOperator.Parse($"{tPamKmen.NameOid}=?", lPamKmenOid))
+        lPamKmen = lEditUow.FindObject(Of tPamKmen)(CriteriaOperator.Parse($"{NameOf(tPamKmen.Oid)}=?", lPamKmenOid))
 
         If IsNothing(lPamKmen) Then
             Return
@@ -186,10 +186,10 @@ Partial Public Class VypocetMzdy
         ' from the in-memory calculation, so unsaved recalculated hours count and nothing is
         ' counted twice. A Sum over no rows gives Nothing, which CDec turns into 0.
         lOdpracovaneHodinyDohodaObd = CDec(lEditUow.Evaluate(GetType(tPamMzdyVypocet),
-                                    CriteriaOperator.Parse($"Sum({tPamMzdyVypocet.NameOdpracovaneHodiny})"),
-                                    CriteriaOperator.Parse($"{tPamMzdyVypocet.NamePracPomer}.{tPamPracovnyPomer.NameZamestnanec}.{tPamPracovnyPomer.NameOid}=? 
-                                                 And {tPamMzdyVypocet.NamePracPomer}.{tPamPracovnyPomer.NameParametre}.{tPamPracovnyPomerParam.NameDruhPracovnehoPomeru}=? 
-                                                 And {tPamMzdyVypocet.NameRok}=? And {tPamMzdyVypocet.NameMesiac}<?",
+                                    CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocet.OdpracovaneHodiny)})"),
+                                    CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tPamPracovnyPomer.Oid)}=? 
+                                                 And {NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamPracovnyPomerParam.DruhPracovnehoPomeru)}=? 
+                                                 And {NameOf(tPamMzdyVypocet.Rok)}=? And {NameOf(tPamMzdyVypocet.Mesiac)}<?",
                                                           lPamKmen.Oid, enumDruhPracovnehoPomeru.Dohoda_o_vykonaní_práce, Rok, Mesiac)))
 
         'nutne kvoli opravam, ze je potrebne zamestnanca znova naratat atd a user medzitym tiez niekde mohol upravovat pracovne hodiny
@@ -219,10 +219,10 @@ Partial Public Class VypocetMzdy
         lOdpracovaneHodinyDohodaObd = 0.0
 
         lOdpracovaneHodinyDohodaObd = CDec(lEditUow.Evaluate(GetType(tPamMzdyVypocet),
-                                    CriteriaOperator.Parse($"Sum({tPamMzdyVypocet.NameOdpracovaneHodiny})"),
-                                    CriteriaOperator.Parse($"{tPamMzdyVypocet.NamePracPomer}.{tPamPracovnyPomer.NameZamestnanec}.{tPamPracovnyPomer.NameOid}=? 
-                                                 And {tPamMzdyVypocet.NamePracPomer}.{tPamPracovnyPomer.NameParametre}.{tPamPracovnyPomerParam.NameDruhPracovnehoPomeru}=? 
-                                                 And {tPamMzdyVypocet.NameRok}=? And {tPamMzdyVypocet.NameMesiac}<?",
+                                    CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocet.OdpracovaneHodiny)})"),
+                                    CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tPamPracovnyPomer.Oid)}=? 
+                                                 And {NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamPracovnyPomerParam.DruhPracovnehoPomeru)}=? 
+                                                 And {NameOf(tPamMzdyVypocet.Rok)}=? And {NameOf(tPamMzdyVypocet.Mesiac)}<?",
                                                           lPamKmen.Oid, enumDruhPracovnehoPomeru.Dohoda_Sezonna_Praca, Rok, Mesiac)))
 
         For Each lPracPomer As tPamPracovnyPomer In lPamKmen.PracovnePomery

@@ -56,6 +56,22 @@ Public Class tPamMzdyVypocetPolozky
            End Set
        End Property
 
+       ''' <summary>
+       ''' iMesiac and iRok under the names that criteria, NameOf and SetPropertyValue use.
+       ''' </summary>
+       <PersistentAlias("iMesiac")>
+       Public ReadOnly Property Mesiac As Integer
+           Get
+               Return iMesiac
+           End Get
+       End Property
+       <PersistentAlias("iRok")>
+       Public ReadOnly Property Rok As Integer
+           Get
+               Return iRok
+           End Get
+       End Property
+
        Private _mzdovaPolozka As tDefiniciaMzdovaPolozka
        <ShowInGridAttribute(InGrid.Both)>
        <DXDisplayName(GetType(tPamMzdyVypocetPolozky), "EcoSunDataRes", "MzdovaPolozka", "Mzdová položka")>
@@ -265,6 +281,22 @@ Public Class tPamMzdyVypocetPolozky
                ' The change is reported under "Rok", matching RokFieldName below.
                SetPropertyValue(Of Integer)("Rok", _rok, value)
            End Set
+       End Property
+
+       ''' <summary>
+       ''' iMesiac and iRok under the names that criteria, NameOf and SetPropertyValue use.
+       ''' </summary>
+       <PersistentAlias("iMesiac")>
+       Public ReadOnly Property Mesiac As Integer
+           Get
+               Return iMesiac
+           End Get
+       End Property
+       <PersistentAlias("iRok")>
+       Public ReadOnly Property Rok As Integer
+           Get
+               Return iRok
+           End Get
        End Property
 
        ''' <summary>

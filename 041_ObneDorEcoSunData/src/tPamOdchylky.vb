@@ -61,6 +61,22 @@ Public Class tPamOdchylky
         End Set
     End Property
 
+    ''' <summary>
+    ''' iMesiac and iRok under the names that criteria, NameOf and SetPropertyValue use.
+    ''' </summary>
+    <PersistentAlias("iMesiac")>
+    Public ReadOnly Property Mesiac As Integer
+        Get
+            Return iMesiac
+        End Get
+    End Property
+    <PersistentAlias("iRok")>
+    Public ReadOnly Property Rok As Integer
+        Get
+            Return iRok
+        End Get
+    End Property
+
     Private _odchylka As tDefiniciaMzdovaPolozka
     <ShowInGrid(InGrid.Show), System.ComponentModel.DXDisplayName(GetType(tPamOdchylky), "EcoSunDataRes", "Odchylka", "Odchýlka")>
     Public Property Odchylka() As tDefiniciaMzdovaPolozka

@@ -622,11 +622,11 @@ Public Class tPamPracovnyPomer
             ' ObdobieDo. Only absences that cover the whole month, or are open-ended, are counted;
             ' one that starts on the 5th does not count.
             Dim SumaNepritomnost As Integer = CInt(Uow.Evaluate(GetType(tPamNepritomnost), CriteriaOperator.Parse("Count()"),
-                                            CriteriaOperator.Parse($"{NameOf(tPamNepritomnost.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {tPamNepritomnost.S.ObdobieOd}<=? And ({tPamNepritomnost.S.ObdobieDo} >=? Or Isnull({tPamNepritomnost.S.ObdobieDo})) And {tPamNepritomnost.S.DruhNepritomnosti}=?", Oid, nPrvyDenMes, nPoslednyDenMes, enumDruhNepritomnosti.Materské)))
+                                            CriteriaOperator.Parse($"{NameOf(tPamNepritomnost.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamNepritomnost.ObdobieOd)}<=? And ({NameOf(tPamNepritomnost.ObdobieDo)} >=? Or Isnull({NameOf(tPamNepritomnost.ObdobieDo)})) And {NameOf(tPamNepritomnost.DruhNepritomnosti)}=?", Oid, nPrvyDenMes, nPoslednyDenMes, enumDruhNepritomnosti.Materské)))
             ' Leave hours and worked hours from this month's payroll rows are added together. CDec
             ' turns a Nothing result into 0.
-            Dim VyplatenePN As Decimal = CDec(Uow.Evaluate(GetType(tPamMzdyVypocet), CriteriaOperator.Parse($"Sum({tPamMzdyVypocet.S.PocetHodinDovolenka}+{tPamMzdyVypocet.S.OdpracovaneHodiny})"),
-                                                CriteriaOperator.Parse($"{tPamMzdyVypocet.S.PracPomer}.{NameOf(tPamPracovnyPomer.Oid)}=? And {tPamMzdyVypocet.S.Mesiac}=? And {tPamMzdyVypocet.S.Rok} =?", Oid, rokMes, rokAppRok)))
+            Dim VyplatenePN As Decimal = CDec(Uow.Evaluate(GetType(tPamMzdyVypocet), CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocet.PocetHodinDovolenka)}+{NameOf(tPamMzdyVypocet.OdpracovaneHodiny)})"),
+                                                CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamMzdyVypocet.Mesiac)}=? And {NameOf(tPamMzdyVypocet.Rok)} =?", Oid, rokMes, rokAppRok)))
             Dim PriznakMaterskaDovolenka As Boolean = False
             ' The flag needs at least one whole-month absence and zero hours together. Any worked
             ' or leave hour in the month clears it.
@@ -646,11 +646,11 @@ Public Class tPamPracovnyPomer
 
             'žiadosti o dovolenku v aktuálnom mesiaci
             Dim SumaNepritomnost As Integer = CInt(Uow.Evaluate(GetType(tPamNepritomnost), CriteriaOperator.Parse("Count()"),
-                                            CriteriaOperator.Parse($"{NameOf(tPamNepritomnost.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {tPamNepritomnost.S.ObdobieOd}<=? And ({tPamNepritomnost.S.ObdobieDo} >=? Or Isnull({tPamNepritomnost.S.ObdobieDo})) And {tPamNepritomnost.S.DruhNepritomnosti}=?",
+                                            CriteriaOperator.Parse($"{NameOf(tPamNepritomnost.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamNepritomnost.ObdobieOd)}<=? And ({NameOf(tPamNepritomnost.ObdobieDo)} >=? Or Isnull({NameOf(tPamNepritomnost.ObdobieDo)})) And {NameOf(tPamNepritomnost.DruhNepritomnosti)}=?",
                                                                    Oid, nPrvyDenMes, nPoslednyDenMes, enumDruhNepritomnosti.Rodičovská_dovolenka)))
 
-            Dim VyplatenePN As Decimal = CDec(Uow.Evaluate(GetType(tPamMzdyVypocet), CriteriaOperator.Parse($"Sum({tPamMzdyVypocet.S.PocetHodinDovolenka}+{tPamMzdyVypocet.S.OdpracovaneHodiny})"),
-                                                CriteriaOperator.Parse($"{tPamMzdyVypocet.S.PracPomer}.{NameOf(tPamPracovnyPomer.Oid)}=? And {tPamMzdyVypocet.S.Mesiac}=? And {tPamMzdyVypocet.S.Rok} =?", Oid, rokMes, rokAppRok)))
+            Dim VyplatenePN As Decimal = CDec(Uow.Evaluate(GetType(tPamMzdyVypocet), CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocet.PocetHodinDovolenka)}+{NameOf(tPamMzdyVypocet.OdpracovaneHodiny)})"),
+                                                CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamMzdyVypocet.Mesiac)}=? And {NameOf(tPamMzdyVypocet.Rok)} =?", Oid, rokMes, rokAppRok)))
             Dim PriznakMaterskaDovolenka As Boolean = False
             If SumaNepritomnost > 0 AndAlso VyplatenePN = 0 Then PriznakMaterskaDovolenka = True
             Return PriznakMaterskaDovolenka
@@ -669,11 +669,11 @@ Public Class tPamPracovnyPomer
             ' The same whole-month rule as MaterskaDovolenka, for the custody and imprisonment
             ' kind.
             Dim SumaNepritomnost As Integer = CInt(Uow.Evaluate(GetType(tPamNepritomnost), CriteriaOperator.Parse("Count()"),
-                                                CriteriaOperator.Parse($"{NameOf(tPamNepritomnost.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {tPamNepritomnost.S.ObdobieOd}<=? And ({tPamNepritomnost.S.ObdobieDo} >=? Or Isnull({tPamNepritomnost.S.ObdobieDo})) And {tPamNepritomnost.S.DruhNepritomnosti}=?",
+                                                CriteriaOperator.Parse($"{NameOf(tPamNepritomnost.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamNepritomnost.ObdobieOd)}<=? And ({NameOf(tPamNepritomnost.ObdobieDo)} >=? Or Isnull({NameOf(tPamNepritomnost.ObdobieDo)})) And {NameOf(tPamNepritomnost.DruhNepritomnosti)}=?",
                                                                    Oid, nPrvyDenMes, nPoslednyDenMes, enumDruhNepritomnosti.Väzba_a_odňatie_slobody)))
 
-            Dim VyplatenePN As Decimal = CDec(Uow.Evaluate(GetType(tPamMzdyVypocet), CriteriaOperator.Parse($"Sum({tPamMzdyVypocet.S.PocetHodinDovolenka}+{tPamMzdyVypocet.S.OdpracovaneHodiny})"),
-                                                CriteriaOperator.Parse($"{tPamMzdyVypocet.S.PracPomer}.{NameOf(tPamPracovnyPomer.Oid)}=? And {tPamMzdyVypocet.S.Mesiac}=? And {tPamMzdyVypocet.S.Rok} =?", Oid, rokMes, rokAppRok)))
+            Dim VyplatenePN As Decimal = CDec(Uow.Evaluate(GetType(tPamMzdyVypocet), CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocet.PocetHodinDovolenka)}+{NameOf(tPamMzdyVypocet.OdpracovaneHodiny)})"),
+                                                CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamMzdyVypocet.Mesiac)}=? And {NameOf(tPamMzdyVypocet.Rok)} =?", Oid, rokMes, rokAppRok)))
             Dim PriznakMaterskaDovolenka As Boolean = False
             If SumaNepritomnost > 0 AndAlso VyplatenePN = 0 Then PriznakMaterskaDovolenka = True
             Return PriznakMaterskaDovolenka
@@ -692,11 +692,11 @@ Public Class tPamPracovnyPomer
 
             ' The same whole-month rule as MaterskaDovolenka, for the public-function kind.
             Dim SumaNepritomnost As Integer = CInt(Uow.Evaluate(GetType(tPamNepritomnost), CriteriaOperator.Parse("Count()"),
-                                                CriteriaOperator.Parse($"{NameOf(tPamNepritomnost.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {tPamNepritomnost.S.ObdobieOd}<=? And ({tPamNepritomnost.S.ObdobieDo} >=? Or Isnull({tPamNepritomnost.S.ObdobieDo})) And {tPamNepritomnost.S.DruhNepritomnosti}=?",
+                                                CriteriaOperator.Parse($"{NameOf(tPamNepritomnost.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamNepritomnost.ObdobieOd)}<=? And ({NameOf(tPamNepritomnost.ObdobieDo)} >=? Or Isnull({NameOf(tPamNepritomnost.ObdobieDo)})) And {NameOf(tPamNepritomnost.DruhNepritomnosti)}=?",
                                                                    Oid, nPrvyDenMes, nPoslednyDenMes, enumDruhNepritomnosti.Výkon_funkcie)))
 
-            Dim VyplatenePN As Decimal = CDec(Uow.Evaluate(GetType(tPamMzdyVypocet), CriteriaOperator.Parse($"Sum({tPamMzdyVypocet.S.PocetHodinDovolenka}+{tPamMzdyVypocet.S.OdpracovaneHodiny})"),
-                                                CriteriaOperator.Parse($"{tPamMzdyVypocet.S.PracPomer}.{NameOf(tPamPracovnyPomer.Oid)}=? And {tPamMzdyVypocet.S.Mesiac}=? And {tPamMzdyVypocet.S.Rok} =?", Oid, rokMes, rokAppRok)))
+            Dim VyplatenePN As Decimal = CDec(Uow.Evaluate(GetType(tPamMzdyVypocet), CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocet.PocetHodinDovolenka)}+{NameOf(tPamMzdyVypocet.OdpracovaneHodiny)})"),
+                                                CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamMzdyVypocet.Mesiac)}=? And {NameOf(tPamMzdyVypocet.Rok)} =?", Oid, rokMes, rokAppRok)))
             Dim PriznakMaterskaDovolenka As Boolean = False
             If SumaNepritomnost > 0 AndAlso VyplatenePN = 0 Then PriznakMaterskaDovolenka = True
             Return PriznakMaterskaDovolenka
@@ -723,13 +723,13 @@ Public Class tPamPracovnyPomer
         Get
             Dim nOdpracHod As Decimal
             If Not IsNothing(Uow.AplikaciaData) Then
-                Dim sumaHodinAktMes As Decimal = CDec(Uow.Evaluate(GetType(tPamMzdyVypocet), CriteriaOperator.Parse($"Sum({tPamMzdyVypocet.S.OdpracovaneHodiny})"),
-                CriteriaOperator.Parse($"{tPamMzdyVypocet.S.PracPomer}.{NameOf(tPamPracovnyPomer.Oid)}=? And {tPamMzdyVypocet.S.Mesiac}=? And {tPamMzdyVypocet.S.Rok}=?",
+                Dim sumaHodinAktMes As Decimal = CDec(Uow.Evaluate(GetType(tPamMzdyVypocet), CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocet.OdpracovaneHodiny)})"),
+                CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamMzdyVypocet.Mesiac)}=? And {NameOf(tPamMzdyVypocet.Rok)}=?",
                     Oid, Uow.AplikaciaData.ROT.Obdobie, Uow.AplikaciaData.ROT.AppRok.Rok.ToInteger())))
                 ' The Ciastka of the four listed wage items is added to the worked hours of the
                 ' same month and year.
-                sumaHodinAktMes = sumaHodinAktMes + CDec(Uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse($"Sum({tPamMzdyVypocetPolozky.S.Ciastka})"),
-                CriteriaOperator.Parse($"{tPamMzdyVypocetPolozky.S.PracovnyPomer}.{NameOf(tPamPracovnyPomer.Oid)}=? And {tPamMzdyVypocetPolozky.S.Mesiac}=? And {tPamMzdyVypocetPolozky.S.Rok}=? And {tPamMzdyVypocetPolozky.S.MzdovaPolozka}.{tPamMzdovaPolozka.S.Kod} IN('M917', 'M918', 'M3918', 'M2917')",
+                sumaHodinAktMes = sumaHodinAktMes + CDec(Uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocetPolozky.Ciastka)})"),
+                CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocetPolozky.PracovnyPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamMzdyVypocetPolozky.Mesiac)}=? And {NameOf(tPamMzdyVypocetPolozky.Rok)}=? And {NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka)}.{NameOf(tPamMzdovaPolozka.Kod)} IN('M917', 'M918', 'M3918', 'M2917')",
                     Oid, Uow.AplikaciaData.ROT.Obdobie, Uow.AplikaciaData.ROT.AppRok.Rok.ToInteger())))
                 nOdpracHod = sumaHodinAktMes
             Else
@@ -749,8 +749,8 @@ Public Class tPamPracovnyPomer
             Dim nHrubaMzda As Decimal
             If Not IsNothing(Uow.AplikaciaData) Then
                 Dim calcSumaHrubaMesiac As Decimal
-                calcSumaHrubaMesiac = CDec(Uow.Evaluate(GetType(tPamMzdyVypocet), CriteriaOperator.Parse($"Sum({tPamMzdyVypocet.S.HrubaMzda})"),
-                CriteriaOperator.Parse($"{tPamMzdyVypocet.S.PracPomer}.{NameOf(tPamPracovnyPomer.Oid)}=? And {tPamMzdyVypocet.S.Mesiac}=? And {tPamMzdyVypocet.S.Rok}=?",
+                calcSumaHrubaMesiac = CDec(Uow.Evaluate(GetType(tPamMzdyVypocet), CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocet.HrubaMzda)})"),
+                CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamMzdyVypocet.Mesiac)}=? And {NameOf(tPamMzdyVypocet.Rok)}=?",
                     Oid, Uow.AplikaciaData.ROT.Obdobie, Uow.AplikaciaData.ROT.AppRok.Rok.ToInteger())))
                 nHrubaMzda = calcSumaHrubaMesiac
             Else
@@ -1247,7 +1247,7 @@ Public Class tPamPracovnyPomer
                 Dim poslednyDenRoku As New Date(CType(AplikaciaDataEcoSun.ROT.AppRok.Rok, Integer), 12, 31)
                 ' Wage items valid at any point of the application year are included. The year is
                 ' fixed at the first read.
-                _mzdoveZlozkyMZL = New XPCollectionSun(Of tPamMzdove)(Session, CriteriaOperator.Parse($"{tPamMzdove.S.PamPracovnyPomer}=? And {tPamMzdove.S.PlatnostOd}<=? And ({tPamMzdove.S.PlatnostDo}>=? Or Isnull({tPamMzdove.S.PlatnostDo}))", Oid, poslednyDenRoku, prvyDenRoku), New SortProperty(NameOf(tPamMzdove.PlatnostOd), DevExpress.Xpo.DB.SortingDirection.Ascending))
+                _mzdoveZlozkyMZL = New XPCollectionSun(Of tPamMzdove)(Session, CriteriaOperator.Parse($"{NameOf(tPamMzdove.PamPracovnyPomer)}=? And {NameOf(tPamMzdove.PlatnostOd)}<=? And ({NameOf(tPamMzdove.PlatnostDo)}>=? Or Isnull({NameOf(tPamMzdove.PlatnostDo)}))", Oid, poslednyDenRoku, prvyDenRoku), New SortProperty(NameOf(tPamMzdove.PlatnostOd), DevExpress.Xpo.DB.SortingDirection.Ascending))
             End If
             Return _mzdoveZlozkyMZL
         End Get
@@ -1291,7 +1291,7 @@ Public Class tPamPracovnyPomer
             Dim platnostDo As Date = New Date(IIf(oAplikaciaData.ROT.Obdobie = 12, CInt(oAplikaciaData.ROT.AppRok.Rok) + 1, CInt(oAplikaciaData.ROT.AppRok.Rok)), IIf(oAplikaciaData.ROT.Obdobie = 12, 1, oAplikaciaData.ROT.Obdobie + 1), 1).AddDays(-1)
             ' The filter is set on the collection ZakladneMzdovePolozky returned, not on a copy.
             ' It keeps only rows valid at any time during the period month.
-            coll.Filter = CriteriaOperator.Parse($"{tPamMzdove.S.PlatnostOd}<=? And({tPamMzdove.S.PlatnostDo}>=? Or Isnull({tPamMzdove.S.PlatnostDo}))", platnostDo, platnostOd)
+            coll.Filter = CriteriaOperator.Parse($"{NameOf(tPamMzdove.PlatnostOd)}<=? And({NameOf(tPamMzdove.PlatnostDo)}>=? Or Isnull({NameOf(tPamMzdove.PlatnostDo)}))", platnostDo, platnostOd)
             Return coll
         End Get
     End Property
@@ -1348,7 +1348,7 @@ Public Class tPamPracovnyPomer
         Get
             Dim coll As XPCollectionSun = VypocitaneMzdovePolozky
             ' Only the month is filtered; rows of the same month in any year pass.
-            coll.Filter = CriteriaOperator.Parse($"{tPamMzdyVypocetPolozky.S.Mesiac}=?", oAplikaciaData.ROT.Obdobie)
+            coll.Filter = CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocetPolozky.Mesiac)}=?", oAplikaciaData.ROT.Obdobie)
             Return coll
         End Get
     End Property
@@ -1657,7 +1657,7 @@ Public Class tPamPracovnyPomer
                         ' The search goes through Zamestnanec.Oid, so parental leave recorded on
                         ' any contract of this employee suppresses the notice, not only leave on
                         ' this contract.
-                        nRodicVypoc = CType(Uow.FindObject(GetType(tPamNepritomnost), CriteriaOperator.Parse($"{tPamNepritomnost.S.PracPomer}.{NameOf(tPamPracovnyPomer.Zamestnanec)}.{tPamKmen.S.Oid}=? And {tPamNepritomnost.S.DruhNepritomnosti}=? And {tPamNepritomnost.S.ObdobieDo}=? ",
+                        nRodicVypoc = CType(Uow.FindObject(GetType(tPamNepritomnost), CriteriaOperator.Parse($"{NameOf(tPamNepritomnost.PracPomer)}.{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tPamKmen.Oid)}=? And {NameOf(tPamNepritomnost.DruhNepritomnosti)}=? And {NameOf(tPamNepritomnost.ObdobieDo)}=? ",
                                                                        Zamestnanec.Oid, enumDruhNepritomnosti.Rodičovská_dovolenka, nDatumMzdove)), tPamNepritomnost)
 
                         If nRodicVypoc IsNot Nothing Then
@@ -1674,7 +1674,7 @@ Public Class tPamPracovnyPomer
                         ' Duplicates are checked per employee, code, platnost and date, not per
                         ' contract. A second contract of the same employee with the same code and
                         ' date reuses the existing notice and creates none of its own.
-                        Uplny_rozpad = CType(Uow.FindObject(GetType(tPamOznamenieZP), CriteriaOperator.Parse($"{tPamOznamenieZP.S.Zamestnanec}.{tPamKmen.S.Oid}=? And {tPamOznamenieZP.S.Kod}=? And {tPamOznamenieZP.S.Platnost}=? And {tPamOznamenieZP.S.Datum}=?",
+                        Uplny_rozpad = CType(Uow.FindObject(GetType(tPamOznamenieZP), CriteriaOperator.Parse($"{NameOf(tPamOznamenieZP.Zamestnanec)}.{NameOf(tPamKmen.Oid)}=? And {NameOf(tPamOznamenieZP.Kod)}=? And {NameOf(tPamOznamenieZP.Platnost)}=? And {NameOf(tPamOznamenieZP.Datum)}=?",
                                                          Zamestnanec.Oid, kodzm, platnost, nDatumMzdove)), tPamOznamenieZP)
                         If Uplny_rozpad Is Nothing Then
                             ' The insurer is copied from the employee's parameters at save time.

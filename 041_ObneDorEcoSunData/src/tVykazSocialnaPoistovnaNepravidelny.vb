@@ -56,6 +56,22 @@ Public Class tVykazSocialnaPoistovnaNepravidelny
         End Set
     End Property
 
+    ''' <summary>
+    ''' iMesiac and iRok under the names that criteria, NameOf and SetPropertyValue use.
+    ''' </summary>
+    <PersistentAlias("iMesiac")>
+    Public ReadOnly Property Mesiac As Integer
+        Get
+            Return iMesiac
+        End Get
+    End Property
+    <PersistentAlias("iRok")>
+    Public ReadOnly Property Rok As Integer
+        Get
+            Return iRok
+        End Get
+    End Property
+
     Private _socialnaPoistovna As tSocPoistovna
     <DXDisplayName(GetType(tVykazSocialnaPoistovnaNepravidelny), "EcoSunDataRes", "SocialnaPoistovna", "Sociálna poisťovňa")>
     <ShowInGrid(Nothing)>

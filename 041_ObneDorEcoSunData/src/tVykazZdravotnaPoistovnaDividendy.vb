@@ -66,6 +66,22 @@ Public Class tVykazZdravotnaPoistovnaDividendy
         End Set
     End Property
 
+    ''' <summary>
+    ''' iMesiac and iRok under the names that criteria, NameOf and SetPropertyValue use.
+    ''' </summary>
+    <PersistentAlias("iMesiac")>
+    Public ReadOnly Property Mesiac As Integer
+        Get
+            Return iMesiac
+        End Get
+    End Property
+    <PersistentAlias("iRok")>
+    Public ReadOnly Property Rok As Integer
+        Get
+            Return iRok
+        End Get
+    End Property
+
     Private _zdravotnaPoistovna As tZdravPoistovna
     ''' <summary>
     ''' Stored in column ZdravPoistovnaOrg, so renaming the property leaves the column as it is.
