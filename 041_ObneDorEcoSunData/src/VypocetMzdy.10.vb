@@ -34,8 +34,8 @@ Partial Public Class VypocetMzdy
             ' Sums what was claimed for this period on other filings. Rows filed in a month equal
             ' to PushMesiac are left out, and the filing year is not compared. When no rows match,
             ' SUM yields Nothing, which CType turns into 0.
-            lv_VZUplatnENE = CType(EditUOW.Evaluate(GetType(tVykazSocPoistPrilNepravidelny), CriteriaOperator.Parse(String.Format("SUM({0})", tVykazSocPoistPrilNepravidelny.sColNames_UplatneneOOP)),
-                         CriteriaOperator.Parse(String.Format("{0}=? And {1}=? And {2}=? And {3}<>?", tVykazSocPoistPrilNepravidelny.sColNames_PracovnyPomer, tVykazSocPoistPrilNepravidelny.sColNames_RokSpatne, tVykazSocPoistPrilNepravidelny.sColNames_MesiacSpatne, tVykazSocPoistPrilNepravidelny.sColNames_Mesiac), in_PracPomer.Oid, in_Rok, in_Mesiac, Me.PushMesiac)), Decimal)
+            lv_VZUplatnENE = CType(EditUOW.Evaluate(GetType(tVykazSocPoistPrilNepravidelny), CriteriaOperator.Parse(String.Format("SUM({0})", NameOf(tVykazSocPoistPrilNepravidelny.UplatneneOOP))),
+                         CriteriaOperator.Parse(String.Format("{0}=? And {1}=? And {2}=? And {3}<>?", NameOf(tVykazSocPoistPrilNepravidelny.PracovnyPomer), NameOf(tVykazSocPoistPrilNepravidelny.RokSpatne), NameOf(tVykazSocPoistPrilNepravidelny.MesiacSpatne), NameOf(tVykazSocPoistPrilNepravidelny.Mesiac)), in_PracPomer.Oid, in_Rok, in_Mesiac, Me.PushMesiac)), Decimal)
         End If
         ' When VZ is below what is left, the whole VZ is deductible.
         If in_VZ < (lv_OOP - lv_VZUplatnENE) Then
@@ -112,7 +112,7 @@ Partial Public Class VypocetMzdy
             ' Loads only absences that overlap the month: they start before the first day of the
             ' next month and have no end or end on or after the first day.
             dcx_Absencie = New XPCollectionSun(Of tPamNepritomnost)(EditUOW, CriteriaOperator.Parse(String.Format(
-                          "{0}=? And {1}<? And (IsNull({2}) Or {3}>=?)", tPamNepritomnost.sColNames_PracPomer, tPamNepritomnost.sColNames_ObdobieOd, tPamNepritomnost.sColNames_ObdobieDo, tPamNepritomnost.sColNames_ObdobieDo),
+                          "{0}=? And {1}<? And (IsNull({2}) Or {3}>=?)", NameOf(tPamNepritomnost.PracPomer), NameOf(tPamNepritomnost.ObdobieOd), NameOf(tPamNepritomnost.ObdobieDo), NameOf(tPamNepritomnost.ObdobieDo)),
                           dx_PP.Oid, datDen.AddMonths(1), datDen))
 
             Do While datDen.Month = Mesiac

@@ -70,10 +70,10 @@ Partial Public Class VypocetMzdy
             ' Regular income comes from deviations for this month. Items under M2_991 and
             ' deviation code 18702 are left out here.
             lVZ = (DirectCast(lUowRok, Session)).Evaluate(GetType(tPamOdchylky), CriteriaOperator.Parse("Sum(Hodnota1)"),
-                                                                            CriteriaOperator.Parse(String.Format("PracPomer.Oid=? And Mesiac=? And Odchylka.RodicMzdovejPolozky.{0}=? And Odchylka.RodicMzdovejPolozky.HrubaMzda=? And Odchylka.RodicMzdovejPolozky.Kod<>? And {1}.{2}<>?", in_FondSPText, NameOf(tPamOdchylky.Odchylka), NameOf(tPamOdchylky.Odchylka.Kod)), in_PracPomer.Oid, Mesiac, True, False, "M2_991", "18702"))
+                                                                            CriteriaOperator.Parse(String.Format("PracPomer.Oid=? And Mesiac=? And Odchylka.RodicMzdovejPolozky.{0}=? And Odchylka.RodicMzdovejPolozky.HrubaMzda=? And Odchylka.RodicMzdovejPolozky.Kod<>? And {1}.{2}<>?", in_FondSPText, NameOf(tPamOdchylky.Odchylka), NameOf(tDefiniciaMzdovaPolozka.Kod)), in_PracPomer.Oid, Mesiac, True, False, "M2_991", "18702"))
             ' M2_991 items are valued as Hodnota1 * Hodnota2 instead of Hodnota1 alone.
             lVZ += CDec((DirectCast(lUowRok, Session)).Evaluate(GetType(tPamOdchylky), CriteriaOperator.Parse("Sum(Hodnota1*Hodnota2)"),
-                                                                             CriteriaOperator.Parse(String.Format("PracPomer.Oid=? And Mesiac=? And Odchylka.RodicMzdovejPolozky.{0}=? And Odchylka.RodicMzdovejPolozky.HrubaMzda=? And Odchylka.RodicMzdovejPolozky.Kod=? And {1}.{2}<>?", in_FondSPText, NameOf(tPamOdchylky.Odchylka), NameOf(tPamOdchylky.Odchylka.Kod)), in_PracPomer.Oid, Mesiac, True, False, "M2_991", "18702")))
+                                                                             CriteriaOperator.Parse(String.Format("PracPomer.Oid=? And Mesiac=? And Odchylka.RodicMzdovejPolozky.{0}=? And Odchylka.RodicMzdovejPolozky.HrubaMzda=? And Odchylka.RodicMzdovejPolozky.Kod=? And {1}.{2}<>?", in_FondSPText, NameOf(tPamOdchylky.Odchylka), NameOf(tDefiniciaMzdovaPolozka.Kod)), in_PracPomer.Oid, Mesiac, True, False, "M2_991", "18702")))
         Else
             ' In the push period the in-memory items are used instead of a database query. These
             ' items may not be saved yet.

@@ -16,7 +16,7 @@ Partial Public Class tPamMzdyVypocet
             ' Sums Ciastka of this employment's items for the month with one wage item code.
             ' The year is not part of the filter. PracPomer must be set, because its Oid is
             ' read directly. If Evaluate yields Nothing, VB converts it to 0.
-            Dim value As Decimal = Uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse(String.Format("Sum({0})", NameOf(tPamMzdyVypocetPolozky.Ciastka))), CriteriaOperator.Parse(String.Format("{0}.{1}=? And {2}.{3} IN ('M2_8062') And {4}=?", NameOf(tPamMzdyVypocetPolozky.PracovnyPomer), NameOf(tPamMzdyVypocetPolozky.PracovnyPomer.Oid), NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka), NameOf(tPamMzdovaPolozka.Kod), NameOf(tPamMzdyVypocetPolozky.Mesiac)), PracPomer.Oid, Mesiac))
+            Dim value As Decimal = Uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse(String.Format("Sum({0})", NameOf(tPamMzdyVypocetPolozky.Ciastka))), CriteriaOperator.Parse(String.Format("{0}.{1}=? And {2}.{3} IN ('M2_8062') And {4}=?", NameOf(tPamMzdyVypocetPolozky.PracovnyPomer), NameOf(tPamPracovnyPomer.Oid), NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka), NameOf(tPamMzdovaPolozka.Kod), NameOf(tPamMzdyVypocetPolozky.Mesiac)), PracPomer.Oid, Mesiac))
 
             Return value
 
@@ -34,7 +34,7 @@ Partial Public Class tPamMzdyVypocet
 
             ' This follows the same pattern as BPD_IPzamestnavatel, with only the item code
             ' changed. The five BPD properties differ only in that literal.
-            Dim value As Decimal = Uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse(String.Format("Sum({0})", NameOf(tPamMzdyVypocetPolozky.Ciastka))), CriteriaOperator.Parse(String.Format("{0}.{1}=? And {2}.{3} IN ('M2_8109') And {4}=?", NameOf(tPamMzdyVypocetPolozky.PracovnyPomer), NameOf(tPamMzdyVypocetPolozky.PracovnyPomer.Oid), NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka), NameOf(tPamMzdovaPolozka.Kod), NameOf(tPamMzdyVypocetPolozky.Mesiac)), PracPomer.Oid, Mesiac))
+            Dim value As Decimal = Uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse(String.Format("Sum({0})", NameOf(tPamMzdyVypocetPolozky.Ciastka))), CriteriaOperator.Parse(String.Format("{0}.{1}=? And {2}.{3} IN ('M2_8109') And {4}=?", NameOf(tPamMzdyVypocetPolozky.PracovnyPomer), NameOf(tPamPracovnyPomer.Oid), NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka), NameOf(tPamMzdovaPolozka.Kod), NameOf(tPamMzdyVypocetPolozky.Mesiac)), PracPomer.Oid, Mesiac))
 
             Return value
 
@@ -50,7 +50,7 @@ Partial Public Class tPamMzdyVypocet
 
         Get
 
-            Dim value As Decimal = Uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse(String.Format("Sum({0})", NameOf(tPamMzdyVypocetPolozky.Ciastka))), CriteriaOperator.Parse(String.Format("{0}.{1}=? And {2}.{3} IN ('M2_81065') And {4}=?", NameOf(tPamMzdyVypocetPolozky.PracovnyPomer), NameOf(tPamMzdyVypocetPolozky.PracovnyPomer.Oid), NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka), NameOf(tPamMzdovaPolozka.Kod), NameOf(tPamMzdyVypocetPolozky.Mesiac)), PracPomer.Oid, Mesiac))
+            Dim value As Decimal = Uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse(String.Format("Sum({0})", NameOf(tPamMzdyVypocetPolozky.Ciastka))), CriteriaOperator.Parse(String.Format("{0}.{1}=? And {2}.{3} IN ('M2_81065') And {4}=?", NameOf(tPamMzdyVypocetPolozky.PracovnyPomer), NameOf(tPamPracovnyPomer.Oid), NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka), NameOf(tPamMzdovaPolozka.Kod), NameOf(tPamMzdyVypocetPolozky.Mesiac)), PracPomer.Oid, Mesiac))
 
             Return value
 
@@ -66,7 +66,7 @@ Partial Public Class tPamMzdyVypocet
 
         Get
 
-            Dim value As Decimal = Uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse(String.Format("Sum({0})", NameOf(tPamMzdyVypocetPolozky.Ciastka))), CriteriaOperator.Parse(String.Format("{0}.{1}=? And {2}.{3} IN ('M2_81063') And {4}=?", NameOf(tPamMzdyVypocetPolozky.PracovnyPomer), NameOf(tPamMzdyVypocetPolozky.PracovnyPomer.Oid), NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka), NameOf(tPamMzdovaPolozka.Kod), NameOf(tPamMzdyVypocetPolozky.Mesiac)), PracPomer.Oid, Mesiac))
+            Dim value As Decimal = Uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse(String.Format("Sum({0})", NameOf(tPamMzdyVypocetPolozky.Ciastka))), CriteriaOperator.Parse(String.Format("{0}.{1}=? And {2}.{3} IN ('M2_81063') And {4}=?", NameOf(tPamMzdyVypocetPolozky.PracovnyPomer), NameOf(tPamPracovnyPomer.Oid), NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka), NameOf(tPamMzdovaPolozka.Kod), NameOf(tPamMzdyVypocetPolozky.Mesiac)), PracPomer.Oid, Mesiac))
 
             Return value
 
@@ -82,7 +82,7 @@ Partial Public Class tPamMzdyVypocet
 
         Get
 
-            Dim value As Decimal = Uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse(String.Format("Sum({0})", NameOf(tPamMzdyVypocetPolozky.Ciastka))), CriteriaOperator.Parse(String.Format("{0}.{1}=? And {2}.{3} IN ('M2_81064') And {4}=?", NameOf(tPamMzdyVypocetPolozky.PracovnyPomer), NameOf(tPamMzdyVypocetPolozky.PracovnyPomer.Oid), NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka), NameOf(tPamMzdovaPolozka.Kod), NameOf(tPamMzdyVypocetPolozky.Mesiac)), PracPomer.Oid, Mesiac))
+            Dim value As Decimal = Uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse(String.Format("Sum({0})", NameOf(tPamMzdyVypocetPolozky.Ciastka))), CriteriaOperator.Parse(String.Format("{0}.{1}=? And {2}.{3} IN ('M2_81064') And {4}=?", NameOf(tPamMzdyVypocetPolozky.PracovnyPomer), NameOf(tPamPracovnyPomer.Oid), NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka), NameOf(tPamMzdovaPolozka.Kod), NameOf(tPamMzdyVypocetPolozky.Mesiac)), PracPomer.Oid, Mesiac))
 
             Return value
 
@@ -151,7 +151,7 @@ Partial Public Class tPamMzdyVypocet
             ' Only items whose wage item has ZaradDoPriemerNaPasku = True count toward the
             ' average.
             Dim _zaradDoPriemeru As Decimal = Uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse(String.Format("Sum({0})", NameOf(tPamMzdyVypocetPolozky.Ciastka))),
-                CriteriaOperator.Parse(String.Format("{0}.{1}=? And {2}=? And {3}.{4}=?", NameOf(tPamMzdyVypocetPolozky.PracovnyPomer), NameOf(tPamMzdyVypocetPolozky.PracovnyPomer.Oid),
+                CriteriaOperator.Parse(String.Format("{0}.{1}=? And {2}=? And {3}.{4}=?", NameOf(tPamMzdyVypocetPolozky.PracovnyPomer), NameOf(tPamPracovnyPomer.Oid),
                 NameOf(tPamMzdyVypocetPolozky.Mesiac), NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka), NameOf(tPamMzdovaPolozka.ZaradDoPriemerNaPasku)), PracPomer.Oid, Mesiac, True))
             ' Overtime hours are added to the worked hours, so the average is taken per hour
             ' actually worked, including overtime.
