@@ -39,6 +39,14 @@ Public Class VypocetRekapitulacieMiezd
     Public Sub New(ByVal uowVypocet As UnitOfWorkSun)
         uow = uowVypocet
     End Sub
+
+    ' Nested structure as in 043 EcoSun/Data/Pam/VypocetRekapitulacieMiezd.vb (the older copy of this class).
+    Public Structure Strediska
+        Public Property Cislo As String
+        Public Property nazov As String
+        Public Property Poradie As Integer
+    End Structure
+
     ''' <summary>
     ''' Splits one wage item amount across the employee's work shares and adds each part to that
     ''' share's cost centre.
