@@ -232,9 +232,9 @@ Partial Public Class VypocetRZD
                     If dMesVypocet.MaNarok = 1 Then
                         ' Narok na Rok 2025 podla Vieku detata
                         If lVek = 15 Then
-                            dMesVypocet.Novy = DanoveKonstanty.BonusNovyDo15
+                            dMesVypocet.Novy = DatoveFunkciePAM.DanoveKonstanty.BonusNovyDo15
                         Else
-                            dMesVypocet.Novy = DanoveKonstanty.BonusNovyNad15
+                            dMesVypocet.Novy = DatoveFunkciePAM.DanoveKonstanty.BonusNovyNad15
                         End If
                     Else
                         dMesVypocet.Novy = 0
@@ -359,10 +359,10 @@ Partial Public Class VypocetRZD
 
             ' Up to PlnyDBDoSumy the capped amount stands. Above it, each child's yearly total is
             ' cut by a tenth of the excess. Example: an excess of 1200 gives lZniz 120.
-            If lRocneZD.ZakladDane <= DanoveKonstanty.PlnyDBDoSumy Then
+            If lRocneZD.ZakladDane <= DatoveFunkciePAM.DanoveKonstanty.PlnyDBDoSumy Then
                 lRocneZD.NarokNaDBonus = lDBNovy1_12
             Else
-                Dim lZniz = Math.Round((lRocneZD.ZakladDane - DanoveKonstanty.PlnyDBDoSumy) / 10, 2, MidpointRounding.AwayFromZero)
+                Dim lZniz = Math.Round((lRocneZD.ZakladDane - DatoveFunkciePAM.DanoveKonstanty.PlnyDBDoSumy) / 10, 2, MidpointRounding.AwayFromZero)
 
                 ' ak druha cast zakladu presiahla sumu plneho DB narok ma chybajucu ciastku,
                 If lZniz > 0 Then
@@ -460,9 +460,9 @@ Partial Public Class VypocetRZD
 
                     ' Narok na Rok 2023 podla Vieku detata
                     If lVek = 18 Then
-                        dMesVypocet.Novy = DanoveKonstanty.BonusNovyDo18
+                        dMesVypocet.Novy = DatoveFunkciePAM.DanoveKonstanty.BonusNovyDo18
                     Else
-                        dMesVypocet.Novy = DanoveKonstanty.BonusNovyNad18
+                        dMesVypocet.Novy = DatoveFunkciePAM.DanoveKonstanty.BonusNovyNad18
                     End If
 
                     in_MaximDB1_12 += dMesVypocet.Novy
@@ -718,17 +718,17 @@ Partial Public Class VypocetRZD
 
         Select Case in_PocetDeti
             Case 1
-                v_dbNarok = Math.Round((in_CZD * (DanoveKonstanty.PercentoDB1 / 100) / in_CelkomMesiacov) * in_Mesiacov, 2, MidpointRounding.AwayFromZero)
+                v_dbNarok = Math.Round((in_CZD * (DatoveFunkciePAM.DanoveKonstanty.PercentoDB1 / 100) / in_CelkomMesiacov) * in_Mesiacov, 2, MidpointRounding.AwayFromZero)
             Case 2
-                v_dbNarok = Math.Round((in_CZD * (DanoveKonstanty.PercentoDB2 / 100) / in_CelkomMesiacov) * in_Mesiacov, 2, MidpointRounding.AwayFromZero)
+                v_dbNarok = Math.Round((in_CZD * (DatoveFunkciePAM.DanoveKonstanty.PercentoDB2 / 100) / in_CelkomMesiacov) * in_Mesiacov, 2, MidpointRounding.AwayFromZero)
             Case 3
-                v_dbNarok = Math.Round((in_CZD * (DanoveKonstanty.PercentoDB3 / 100) / in_CelkomMesiacov) * in_Mesiacov, 2, MidpointRounding.AwayFromZero)
+                v_dbNarok = Math.Round((in_CZD * (DatoveFunkciePAM.DanoveKonstanty.PercentoDB3 / 100) / in_CelkomMesiacov) * in_Mesiacov, 2, MidpointRounding.AwayFromZero)
             Case 4
-                v_dbNarok = Math.Round((in_CZD * (DanoveKonstanty.PercentoDB4 / 100) / in_CelkomMesiacov) * in_Mesiacov, 2, MidpointRounding.AwayFromZero)
+                v_dbNarok = Math.Round((in_CZD * (DatoveFunkciePAM.DanoveKonstanty.PercentoDB4 / 100) / in_CelkomMesiacov) * in_Mesiacov, 2, MidpointRounding.AwayFromZero)
             Case 5
-                v_dbNarok = Math.Round((in_CZD * (DanoveKonstanty.PercentoDB5 / 100) / in_CelkomMesiacov) * in_Mesiacov, 2, MidpointRounding.AwayFromZero)
+                v_dbNarok = Math.Round((in_CZD * (DatoveFunkciePAM.DanoveKonstanty.PercentoDB5 / 100) / in_CelkomMesiacov) * in_Mesiacov, 2, MidpointRounding.AwayFromZero)
             Case Else
-                v_dbNarok = Math.Round((in_CZD * (DanoveKonstanty.PercentoDB6 / 100) / in_CelkomMesiacov) * in_Mesiacov, 2, MidpointRounding.AwayFromZero)
+                v_dbNarok = Math.Round((in_CZD * (DatoveFunkciePAM.DanoveKonstanty.PercentoDB6 / 100) / in_CelkomMesiacov) * in_Mesiacov, 2, MidpointRounding.AwayFromZero)
         End Select
 
         Return v_dbNarok

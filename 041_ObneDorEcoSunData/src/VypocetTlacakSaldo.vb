@@ -1,7 +1,6 @@
 Partial Public Class VypocetTlacakSaldo
     Public uow As UnitOfWorkEcoSun
     Public prehladDokladovCollection As ObneDor.Fw.Data.XPCollectionSunDisplay
-    Public Const prazdny_typ_dokladu As String = "bez typu"
     Public SaldoPolPouzitePreTlacovku As New List(Of Guid)
 
 

@@ -8,7 +8,7 @@ Imports DevExpress.Xpo.DB
 
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
 
 Partial Public Class VypocetMzdy

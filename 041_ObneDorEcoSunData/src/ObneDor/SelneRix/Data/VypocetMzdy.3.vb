@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 Partial Public Class VypocetMzdy
     Implements IDisposable
 

@@ -4,43 +4,11 @@ Imports DevExpress.Xpo
 Imports DevExpress.Xpo.DB
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
     Partial Public Class VypocetMzdy
         Implements IDisposable
 
-        Dim AplikaciaData As AplikaciaData
-
-        Dim EditUOW As UnitOfWorkSelneRix
-
-        Dim Rok As Integer
-        Dim Mesiac As Integer
-        ''' <summary>
-        ''' PamCas(0)(day) is read as the paid hours for each day of the month.
-        ''' </summary>
-        Public PamCas As Decimal()()
-
-        Private Const PamCas_PVsNahradouNesledovane As Integer = 12
-        Private Const PamCas_PracovneVolnoBezNahrady As Integer = 14
-        Private Const PamCas_SprevadzanieClenaRodiny As Integer = 15
-
-        ''' <summary>
-        ''' Keyed by employee Oid, then by employment Oid.
-        ''' </summary>
-        Private DictPamMzdyVypocet As Dictionary(Of Guid, Dictionary(Of Guid, PamMzdyVypocet))
-        Private dictPamRozsahPreSP As Dictionary(Of Guid, Dictionary(Of Guid, PamRozsahSP))
-        Private DictPamMzdyVypocetPolozky As Dictionary(Of Guid, List(Of PamMzdyVypocetPolozky))
-        ''' <summary>
-        ''' Per employee and employment, an array indexed by day of the month.
-        ''' </summary>
-        Private DictDniNemocenskehoPoistenia As Dictionary(Of Guid, Dictionary(Of Guid, Integer()))
-        Private DictDniZdravotnehoPoistenia As Dictionary(Of Guid, Dictionary(Of Guid, Integer()))
-        Public rozsahSP As String
-        Public rozsahZP As String
-        Private MinOdvodDoZdravPoist As Decimal
-        Private OdpracovaneHodiny As Decimal
-        Private PlanovanyFondDni As Decimal
-        Private PlanovanyFondHodiny As Decimal
-        Private HrubaMzda As Decimal
+        ' Fields and constants of this class are declared in its EcoSun half (VypocetMzdy.vb, .14, .19, .21 in the part's root).
 
         Private Sub KontoPracovnehoCasu(ByRef lPracPomerOid As Guid)
             Dim oPamPP As tPamPracovnyPomer

@@ -9,11 +9,9 @@ Imports saxonhe = Saxon.Api
 Imports System.Runtime.Caching
 Imports System.Xml.Xsl
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
     Partial Public Class VypocetTlacakDph
 
-        Public uow As UnitOfWorkSelneRix
-        Public prehladDokladovCollection As Fw.Data.XPCollectionSunDisplay
 
         ''' <summary>
         ''' generuje výstupnú kolekciu

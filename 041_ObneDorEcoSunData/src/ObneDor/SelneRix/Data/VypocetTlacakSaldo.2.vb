@@ -1,5 +1,5 @@
 Imports ObneDor.EcoSun.Data
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
     Partial Public Class VypocetTlacakSaldo
 
         Partial Friend NotInheritable Class aun

@@ -5,10 +5,8 @@ Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 Partial Public Class VypocetTlacakSaldo
-    Public uow As UnitOfWorkSelneRix
-    Public prehladDokladovCollection As ObneDor.Fw.Data.XPCollectionSunDisplay
 
     ''' <summary>
     ''' This marker in the chosen types stands for "no type", so it must not equal a real type name.
