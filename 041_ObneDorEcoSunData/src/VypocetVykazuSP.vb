@@ -131,15 +131,15 @@ Public Class VypocetVykazuSP
             {8}.{9}+
             {10}.{11}) > ?",
             NameOf(tPamMzdyVypocet.Mesiac), NameOf(tPamMzdyVypocet.Rok),
-            NameOf(tPamMzdyVypocet.PamMzdyVypocet), NameOf(tPamMzdyVypocet.NepravidelnyPrijem),
-           NameOf(tPamMzdyVypocet.PamMzdyVypocet), NameOf(tPamMzdyVypocet.NpOdvodZamestnanec),
-           NameOf(tPamMzdyVypocet.PamMzdyVypocet), NameOf(tPamMzdyVypocet.SpOdvodZamestnanec),
-           NameOf(tPamMzdyVypocet.PamMzdyVypocet), NameOf(tPamMzdyVypocet.UpOdvodZamestnavatel),
-           NameOf(tPamMzdyVypocet.PamMzdyVypocet), NameOf(tPamMzdyVypocet.RfsOdvodZamestnavatel)), lAktualnyMesiac, lAktualnyRok, True, 0)
+            "PamMzdyVypocet", NameOf(tPamMzdyVypocet.NepravidelnyPrijem),
+           "PamMzdyVypocet", NameOf(tPamMzdyVypocet.NpOdvodZamestnanec),
+           "PamMzdyVypocet", NameOf(tPamMzdyVypocet.SpOdvodZamestnanec),
+           "PamMzdyVypocet", NameOf(tPamMzdyVypocet.UpOdvodZamestnavatel),
+           "PamMzdyVypocet", NameOf(tPamMzdyVypocet.RfsOdvodZamestnavatel)), lAktualnyMesiac, lAktualnyRok, True, 0)
 
         originalCriteria = DevExpress.Data.Filtering.GroupOperator.Combine(DevExpress.Data.Filtering.GroupOperatorType.And, originalCriteria,
                                                                               DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}.{1}.{2}.{3}.{4}=?",
-                                                                                                                                              NameOf(tPamMzdyVypocet.PamMzdyVypocet),
+                                                                                                                                              "PamMzdyVypocet",
                                                                                                                                               NameOf(tPamMzdyVypocet.PracPomer),
                                                                                                                                               NameOf(tPracovnyPomer.Zamestnanec),
                                                                                                                                               NameOf(tZamestnanec.SocPoistovna),
