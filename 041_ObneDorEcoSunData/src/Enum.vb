@@ -177,6 +177,22 @@ Public Enum enumZdravotnyStav
     <Description("Poberateľ výsluhového dôchodku dovŕšil dôchodkový vek")> Poberateľ_výsluhového_dôchodku_dovŕšil_dôchodkový_vek = 7
     <Description("Poberateľ výsluhového dôchodku")> Poberateľ_výsluhového_dôchodku = 8
     <Description("ZPS Zdravotné - znížený odvod")> ZPS_Zdravotné_znížený_odvod = 10
+    ' Health states the payroll calculation names (VypocetMzdy.9, VypocetMzdy_DANE, tPamMzdyVypocet.19,
+    ' VypocetOznameniaZP2): the normal state and the states with the reduced (...Znizeny) rates.
+    Bežný_stav = Dobrý_zdravotný_stav
+    Sociálne_poistený = Dobrý_zdravotný_stav
+    <Description("Invalidný dôchodca")> Invalidný_dôchodca = 11
+    <Description("Poberám invalidný dôchodok")> Poberam_invalidný_dôchodok = 12
+    <Description("ZPS - z vlastného rozhodnutia")> ZPS_Z_vlastne_rozhodnutie = 13
+    <Description("ZPS - invalida ZdP III")> ZPS_Invalida_ZdP_III = 14
+    <Description("ZPS - bez zdravotného poistenia")> ZPS_Bez_zdravotného_poistenia = 15
+    <Description("ZPS - bez zdravotného poistenia, študent")> ZPS_Bez_zdravotného_poistenia_študent = 16
+    <Description("ZPS - poberateľ dôchodku")> ZPS_Poberatel_dôchodku = 17
+    <Description("ZPS - opatrovanie z 3.2")> ZPS_Opatrovanie_z_3_2 = 18
+    <Description("ZS Zdravotné - znížený odvod")> ZS_Zdravotné_znížený_odvod = 19
+    <Description("ID Zdravotné - znížený odvod")> ID_Zdravotné_znížený_odvod = 20
+    <Description("RD Zdravotné - znížený odvod")> RD_Zdravotné_znížený_odvod = 21
+    <Description("CID Zdravotné - znížený odvod")> CID_Zdravotné_znížený_odvod = 22
 End Enum
 
 ''' <summary>

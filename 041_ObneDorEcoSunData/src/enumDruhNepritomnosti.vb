@@ -189,4 +189,12 @@ Public Enum enumDruhNepritomnosti
     <DC.OrderByValue(40)>
     Rekondičný_pobyt = 4850
 
+    ' Other names the payroll calculation (VypocetMzdy.20/.32) uses for the members above: sickness
+    ' from a work injury or an occupational disease is the work injury case, child care (70 %) is
+    ' handled with maternity.
+    Materske = Materské
+    Nemoc_Pracovny_uraz = Pracovný_úraz
+    Nemoc_Choroba_z_povolania = Pracovný_úraz
+    Starostlivosť_o_dieťa_70_RP = Materské
+
 End Enum
