@@ -13,6 +13,7 @@ Partial Public Class VypocetMzdy
         Private _DniNemPoistSpoluZaPracPomery As Integer
         Private _DniZdravotnePoistenie As Integer
         Private _DopocetDoMinPreZPZnec As Decimal
+        Private _HodNahrPrijmuPracovne As Decimal
         Private _IpOdvodZamestnavatelPot As Decimal
         Private _KalendarneDniCelkom2 As Decimal
         Private _KumulatinveCiastkaKPC As Decimal

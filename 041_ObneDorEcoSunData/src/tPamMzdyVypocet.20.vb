@@ -42,57 +42,57 @@ Partial Public Class tPamMzdyVypocet
         ''' </summary>
         Public ReadOnly Property Rok As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.RokFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(RokFieldName))
             End Get
         End Property
         Public ReadOnly Property Mesiac As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.MesiacFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(MesiacFieldName))
             End Get
         End Property
         Public ReadOnly Property CistaMzda As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.CistaMzdaFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(CistaMzdaFieldName))
             End Get
         End Property
         Public ReadOnly Property HrubaMzda As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.HrubaMzdaFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(HrubaMzdaFieldName))
             End Get
         End Property
         Public ReadOnly Property ZdravotnePoistenieZamestnavatel As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.ZdravotnePoistenieZamestnavatelFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(ZdravotnePoistenieZamestnavatelFieldName))
             End Get
         End Property
         Public ReadOnly Property ZdravotnePoistenieZamestnanec As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.ZdravotnePoistenieZamestnanecFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(ZdravotnePoistenieZamestnanecFieldName))
             End Get
         End Property
         Public ReadOnly Property ZdravotnePoistenieZamestnanecDividendy As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.ZdravotnePoistenieZamestnanecDividendyFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(ZdravotnePoistenieZamestnanecDividendyFieldName))
             End Get
         End Property
         Public ReadOnly Property Fond As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.FondFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(FondFieldName))
             End Get
         End Property
         Public ReadOnly Property Sviatky As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.SviatkyFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(SviatkyFieldName))
             End Get
         End Property
         Public ReadOnly Property OdpracovaneDni As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.OdpracovaneDniFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(OdpracovaneDniFieldName))
             End Get
         End Property
         Public ReadOnly Property OdpracovaneHodiny As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.OdpracovaneHodinyFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(OdpracovaneHodinyFieldName))
             End Get
         End Property
         ''' <summary>
@@ -103,22 +103,22 @@ Partial Public Class tPamMzdyVypocet
         ''' </summary>
         Public ReadOnly Property OdpracovaneHodinyVoSviatok As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.PocetHodNahrZaSviatokFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(PocetHodNahrZaSviatokFieldName))
             End Get
         End Property
         Public ReadOnly Property PocetHodinDovolenka As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.PocetHodinDovolenkaFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(PocetHodinDovolenkaFieldName))
             End Get
         End Property
         Public ReadOnly Property DniNahradaPrijmu As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.DniNahradaPrijmuFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(DniNahradaPrijmuFieldName))
             End Get
         End Property
         Public ReadOnly Property PnOsetrovMater As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.PnOsetrovMaterFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(PnOsetrovMaterFieldName))
             End Get
         End Property
         ''' <summary>
@@ -127,32 +127,32 @@ Partial Public Class tPamMzdyVypocet
         ''' </summary>
         Public ReadOnly Property Zrazky As tPamZrazkyVypocet.FieldsClass
             Get
-                Return New tPamZrazkyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.ZrazkyFieldName))
+                Return New tPamZrazkyVypocet.FieldsClass(GetNestedName(ZrazkyFieldName))
             End Get
         End Property
         Public ReadOnly Property Uzamknute As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.UzamknuteFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(UzamknuteFieldName))
             End Get
         End Property
         Public ReadOnly Property PriemerNaNahradu As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.PriemerNaNahraduFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(PriemerNaNahraduFieldName))
             End Get
         End Property
         Public ReadOnly Property Prvy As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.PrvyFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(PrvyFieldName))
             End Get
         End Property
         Public ReadOnly Property ManualneZmenenaPolozka As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.ManualneZmenenaPolozkaFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(ManualneZmenenaPolozkaFieldName))
             End Get
         End Property
         Public ReadOnly Property NpOdvodZamestnavatel As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.NpOdvodZamestnavatelFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(NpOdvodZamestnavatelFieldName))
             End Get
         End Property
         ''' <summary>
@@ -162,17 +162,17 @@ Partial Public Class tPamMzdyVypocet
         ''' </summary>
         Public ReadOnly Property NpOdvodZamestnanec As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.NpOdvodZamestnaneclFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(NpOdvodZamestnaneclFieldName))
             End Get
         End Property
         Public ReadOnly Property SpOdvodZamestnavatel As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.SpOdvodZamestnavatelFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(SpOdvodZamestnavatelFieldName))
             End Get
         End Property
         Public ReadOnly Property SpOdvodZamestnanec As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.SpOdvodZamestnanecFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(SpOdvodZamestnanecFieldName))
             End Get
         End Property
         Public ReadOnly Property IpOdvodZamestnavatel As tPamMzdyVypocet.FieldsClass
@@ -180,32 +180,32 @@ Partial Public Class tPamMzdyVypocet
                 ' The constant referenced here is spelled IpOdvodZamestnavatellFieldName, which
                 ' differs from the property name. Renaming the constant requires updating this
                 ' reference.
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.IpOdvodZamestnavatellFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(IpOdvodZamestnavatellFieldName))
             End Get
         End Property
         Public ReadOnly Property IpOdvodZamestnanec As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.IpOdvodZamestnanecFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(IpOdvodZamestnanecFieldName))
             End Get
         End Property
         Public ReadOnly Property PvnOdvodZamestnavatel As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.PvnOdvodZamestnavatelFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(PvnOdvodZamestnavatelFieldName))
             End Get
         End Property
         Public ReadOnly Property PvnOdvodZamestnanec As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.PvnOdvodZamestnanecFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(PvnOdvodZamestnanecFieldName))
             End Get
         End Property
         Public ReadOnly Property UpOdvodZamestnavatel As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.UpOdvodZamestnavatelFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(UpOdvodZamestnavatelFieldName))
             End Get
         End Property
         Public ReadOnly Property GpOdvodZamestnavatel As tPamMzdyVypocet.FieldsClass
             Get
-                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(tPamMzdyVypocet.GpOdvodZamestnavatelFieldName))
+                Return New tPamMzdyVypocet.FieldsClass(GetNestedName(GpOdvodZamestnavatelFieldName))
             End Get
         End Property
         ''' <summary>

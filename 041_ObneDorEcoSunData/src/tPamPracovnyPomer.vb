@@ -1219,7 +1219,7 @@ Public Class tPamPracovnyPomer
     Public ReadOnly Property RodinaMZL As XPCollectionSun(Of tPamRodina)
         Get
             If _rodinaMZL Is Nothing Then
-                _rodinaMZL = New XPCollectionSun(Of tPamRodina)(Session, CriteriaOperator.Parse($"{NameOf(tPamNemocVypocet.PamKmen)}=?", Zamestnanec), New SortProperty(NameOf(tPamRodina.DatumNarodenia), DevExpress.Xpo.DB.SortingDirection.Ascending))
+                _rodinaMZL = New XPCollectionSun(Of tPamRodina)(Session, CriteriaOperator.Parse($"{NameOf(tPamRodina.PamKmen)}=?", Zamestnanec), New SortProperty(NameOf(tPamRodina.DatumNarodenia), DevExpress.Xpo.DB.SortingDirection.Ascending))
             End If
             Return _rodinaMZL
         End Get

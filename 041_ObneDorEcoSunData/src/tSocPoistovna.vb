@@ -25,7 +25,7 @@ Public Class tSocPoistovna
         MyBase.New(session)
         ' Runs after the base constructor, so the validator gets an object that is already
         ' attached to its session.
-        tSocPoistovnaValidator.Validator.Init(Me)
+        InitValidator(ValidatorGlobal.PridajValidator(New tSocPoistovnaValidator))
     End Sub
 
 #End Region
