@@ -15,12 +15,12 @@ Public Class MostikDataPam
         typ = eAplikaciaTyp.Pam
     End Sub
 
-    Public Overrides Sub InitData(lAplikaciaData As AplikaciaData, Optional lenRocne As eRocneKonverzie = eRocneKonverzie.okno)
+    Public Overrides Sub InitData(lAplikaciaData As AplikaciaData, lenRocne As eRocneKonverzie)
         MyBase.InitData(lAplikaciaData, lenRocne)
 
     End Sub
 
-    Public Overrides Sub InitData(lAplikaciaData As AplikaciaData, lKonverzieEcosun As Konverzie, Optional lenRocne As eRocneKonverzie = eRocneKonverzie.okno)
+    Public Overrides Sub InitData(lAplikaciaData As AplikaciaData, lKonverzieEcosun As Konverzie, lenRocne As eRocneKonverzie)
         MyBase.InitData(lAplikaciaData, lKonverzieEcosun, lenRocne)
     End Sub
 

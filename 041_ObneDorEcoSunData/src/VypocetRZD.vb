@@ -55,7 +55,7 @@ Partial Public Class VypocetRZD
     End Sub
 
     Public Sub VypocitajRZD(ByRef uow As UnitOfWorkEcoSun, ByRef lRocneZD As tPamRocneZD, lRokZuctovania As Integer)
-        NastavKonstantyNCZD(lRokZuctovania)
+        DatoveFunkciePAM.NastavKonstantyNCZD(lRokZuctovania)
         ' nastavi odpocitatelnu polozku
         NastavOdpocitatelnuPolozku(uow, lRocneZD)
 
@@ -227,7 +227,7 @@ Partial Public Class VypocetRZD
 
                     ' An age of 15 from DajVekDietata2025 selects BonusNovyDo15; every other age
                     ' selects BonusNovyNad15.
-                    Dim lVek As Integer = DajVekDietata2025(lDatumDiet, lRocneZD.Rok, ResMesiac)
+                    Dim lVek As Integer = DatoveFunkciePAM.DajVekDietata2025(lDatumDiet, lRocneZD.Rok, ResMesiac)
 
                     If dMesVypocet.MaNarok = 1 Then
                         ' Narok na Rok 2025 podla Vieku detata
@@ -456,7 +456,7 @@ Partial Public Class VypocetRZD
 
                     If lDatumDiet = New Date Then Continue For
 
-                    Dim lVek As Integer = DajVekDietata2023(lDatumDiet, lRocneZD.Rok, mesiac)
+                    Dim lVek As Integer = DatoveFunkciePAM.DajVekDietata2023(lDatumDiet, lRocneZD.Rok, mesiac)
 
                     ' Narok na Rok 2023 podla Vieku detata
                     If lVek = 18 Then
@@ -583,7 +583,7 @@ Partial Public Class VypocetRZD
 
                     If lDatumDiet = New Date Then Continue For
 
-                    Dim lVek As Integer = DajVekDietata(lDatumDiet, lRocneZD.Rok, mesiac)
+                    Dim lVek As Integer = DatoveFunkciePAM.DajVekDietata(lDatumDiet, lRocneZD.Rok, mesiac)
 
                     ' Narok na Rok 2022 podla Vieku detata
                     If lVek = 6 Then
