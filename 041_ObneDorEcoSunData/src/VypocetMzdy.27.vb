@@ -270,7 +270,7 @@ Partial Public Class VypocetMzdy
                 lEditUOW = EditUOW
             End If
 
-            Dim lCiastkaJednicovoOdmen As Decimal = CDec(lEditUOW.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse(String.Format("Sum({0})", NameOf(tPamMzdyVypocetPolozky.Ciastka))), CriteriaOperator.Parse(String.Format("{0}=? And {1}=? And {2}>=? And {3}<=? And {4}.{5} =?", NameOf(tPamMzdyVypocetPolozky.PracovnyPomer), NameOf(tPamMzdyVypocetPolozky.Rok), NameOf(tPamMzdyVypocetPolozky.Mesiac), NameOf(tPamMzdyVypocetPolozky.Mesiac), NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka), NameOf(tPamMzdove.PriemerPrePPU)), in_PracPomer.Oid, lPredchKvartalRok, lPredchKvartalIdxOd, lPredchKvartalIdxDo, enumKamPriemerPPU.Mesačne)))
+            Dim lCiastkaJednicovoOdmen As Decimal = CDec(lEditUOW.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse(String.Format("Sum({0})", NameOf(tPamMzdyVypocetPolozky.Ciastka))), CriteriaOperator.Parse(String.Format("{0}=? And {1}=? And {2}>=? And {3}<=? And {4}.{5} =?", NameOf(tPamMzdyVypocetPolozky.PracovnyPomer), NameOf(tPamMzdyVypocetPolozky.Rok), NameOf(tPamMzdyVypocetPolozky.Mesiac), NameOf(tPamMzdyVypocetPolozky.Mesiac), NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka), NameOf(tDefiniciaMzdovaPolozka.PriemerPrePPU)), in_PracPomer.Oid, lPredchKvartalRok, lPredchKvartalIdxOd, lPredchKvartalIdxDo, enumKamPriemerPPU.Mesačne)))
             If lCiastkaJednicovoOdmen > 0 Then
                 lPravdPriemerNaNahradu = CDec(Math.Round(((lCiastkaJednicovoOdmen / 21.74) / in_PlanovanyDennyFond), 4, MidpointRounding.AwayFromZero))
             End If

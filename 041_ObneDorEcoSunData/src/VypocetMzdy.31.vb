@@ -397,9 +397,9 @@ Partial Public Class VypocetMzdy
                         If ppp.Zaciatok >= Me.lPrvyDenVMesiaci AndAlso (ppp.Koniec Is Nothing OrElse ppp.Koniec = Nothing OrElse ppp.Koniec >= Me.lPoslednyDenVMesiaci) Then
                             intPocDniZP = DateDiff(DateInterval.Day, ppp.Zaciatok, Me.lPoslednyDenVMesiaci) + 1
                         ElseIf (Not ppp.Koniec Is Nothing AndAlso ppp.Koniec <> Nothing AndAlso ppp.Koniec <= Me.lPoslednyDenVMesiaci) AndAlso ppp.Zaciatok <= Me.lPrvyDenVMesiaci Then
-                            intPocDniZP = DateDiff(DateInterval.Day, Me.lPrvyDenVMesiaci, ppp.Koniec) + 1
+                            intPocDniZP = DateDiff(DateInterval.Day, Me.lPrvyDenVMesiaci, ppp.Koniec.Value) + 1
                         ElseIf ppp.Zaciatok >= Me.lPrvyDenVMesiaci AndAlso Not ppp.Koniec Is Nothing AndAlso ppp.Koniec <> Nothing AndAlso ppp.Koniec <= Me.lPoslednyDenVMesiaci Then
-                            intPocDniZP = DateDiff(DateInterval.Day, ppp.Zaciatok, ppp.Koniec) + 1
+                            intPocDniZP = DateDiff(DateInterval.Day, ppp.Zaciatok, ppp.Koniec.Value) + 1
                         End If
 
                         ' Trimmed to those days only when the employee has a single employment

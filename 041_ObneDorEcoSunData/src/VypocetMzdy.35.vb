@@ -201,10 +201,10 @@ Partial Public Class VypocetMzdy
                 Select Case lPlanovanyDen.DruhSmeny
                     ' The empty cases let these four shift kinds fall through to counting; every
                     ' other kind is skipped.
-                    Case enumDruhSmeny.Pracovnik
-                    Case enumDruhSmeny.Poobedná
-                    Case enumDruhSmeny.Ranná
-                    Case enumDruhSmeny.Nočná
+                    Case enumDruhSmeny.Denná_smena
+                    Case enumDruhSmeny.Poobedňajšia_smena
+                    Case enumDruhSmeny.Ranná_smena
+                    Case enumDruhSmeny.Nočná_smena
                     Case Else
                         Continue For
                 End Select

@@ -22,6 +22,9 @@ Partial Public Class tPamMzdyVypocet
         Public Sub New(ByVal propertyName As String)
             MyBase.New(propertyName)
         End Sub
+        Public Sub New()
+            MyBase.New()
+        End Sub
 #End Region ' Fields constructor
         ''' <summary>
         ''' This returns the field descriptor of tPamPracovnyPomer, not of this class, so members
