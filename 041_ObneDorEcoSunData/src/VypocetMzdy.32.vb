@@ -73,7 +73,7 @@ Partial Public Class VypocetMzdy
 		' A period in the next year is read through a unit of work for that year; otherwise
 		' the caller's unit of work is used.
 		If lRok > Rok Then
-			lEditUowAktMesiac = DatoveFunkcieEcosun.VytvorUOWPodlaRoka(AplikaciaData, lRok, 15, "1")
+			lEditUowAktMesiac = DatoveFunkcieEcosun.VytvorUOWPodlaRoka(AplikaciaData, lRok, eAplikaciaTyp.Pam, "1")
 		End If
 
 		Dim lFinPrispevokStrava = lEditUowAktMesiac.FindObject(Of tPamFinPrispevokStrava)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=? And {2}=?", "PracPomer", "Mesiac", "Rok"), in_PracovnyPomer.Oid, lMesiac, lRok))

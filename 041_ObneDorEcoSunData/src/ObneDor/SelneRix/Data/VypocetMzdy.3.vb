@@ -242,8 +242,8 @@ Partial Public Class VypocetMzdy
                 Case "M005", "M008", "M011"
                     Dim ldVratVsetkeHodiny As Decimal = 0
                     If DictPamCas.ContainsKey(xtPracPomer.Oid) Then
-                        ldVratVsetkeHodiny += DictPamCas.Item(xtPracPomer.Oid).Item(PamCas_NahradneVolno).Sum()
-                        ldVratVsetkeHodiny += DictPamCas.Item(xtPracPomer.Oid).Item(PamCas_PracovneVolnoBezNahrady).Sum()
+                        ldVratVsetkeHodiny += DictPamCas.Item(xtPracPomer.Oid)(PamCas_NahradneVolno).Sum()
+                        ldVratVsetkeHodiny += DictPamCas.Item(xtPracPomer.Oid)(PamCas_PracovneVolnoBezNahrady).Sum()
                     End If
                     xoVypocitanePolozky.Ciastka = VratZakladnuVypocitanuPolozku(xoVypocitanePolozky, xtPracPomer, lolItem.MzdovaPolozka?.SposobVypoctuVstupneMzdove, ciastka, llOdpracovaneHodiny + ldVratVsetkeHodiny, IIf(ListOfNezvysovat.Contains(lolItem.MzdovaPolozka?.RodicMzdovejPolozky?.Kod), 0, lPocetNadcasovychHodin), OdpracovaneDni, xtPracPomer.Parametre.DruhPracovnehoPomeru, lbVypocitatPoistenie, lbVypocitatZvysovanie, False)
                     lbVypocitatZvysovanie = False
