@@ -179,7 +179,7 @@ Public Class PamParametre
                           "WHERE PAR.Mesiac = {3} " +
                           "AND PAR.Rok = {4} " +
                           "AND PAR.GCRecord IS NULL", tabulka1, tabulka2, paramNazov, lAktualnyMesiac, lAktualnyRok)
-      Case eSQLEngineType.SqlLite
+      Case eSQLEngineType.SQLite
         cmd = String.Format(
                           "UPDATE {0} SET {2} = " +
                           "(SELECT PAR.Oid FROM {1} PAR " +

@@ -167,7 +167,7 @@ Public Class VypocetVykazuSP
 
         zamestnanecFilter = DevExpress.Data.Filtering.GroupOperator.Combine(DevExpress.Data.Filtering.GroupOperatorType.And, zamestnanecFilter,
                                                                               DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}.{1}.{2}=?",
-                                                                                                                                              NameOf(tVykazSocialnaPoistovnaNepravidelny.Vykaz),
+                                                                                                                                              NameOf(tVykazSocPoistPrilNepravidelny.Vykaz),
                                                                                                                                               NameOf(tVykazSocialnaPoistovnaNepravidelny.SocPoistovna),
                                                                                                                                               NameOf(tSocPoistovna.Oid)),
                                                                                                                                lSocPoistovna.Oid))

@@ -1413,7 +1413,7 @@ Public Class tDanovePriznanieVykaz
             S12prijimatelObchodneMeno = ""
             S12c4r5 = 0
         Else
-            S12c4r1 = S04r1080 - _s04r1090
+            S12c4r1 = S04r1080 - S04r1090
         End If
 
         ' The 2% share applies when S12c4r2 is at least 0.5% of S12c4r1; otherwise, or when r2
@@ -1531,7 +1531,7 @@ Public Class tDanovePriznanieVykaz
             S04r1000 = 0
         End If
 
-        If _s01_polLicencie Then
+        If S01_polLicencie Then
             S03r900 = S03r900 / 2
             S04r900 = S04r900 / 2
         End If

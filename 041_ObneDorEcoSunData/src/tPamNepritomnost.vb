@@ -840,7 +840,7 @@ Public Class tPamNepritomnost
 		Dim qryRodina As XPQuery(Of tPamRodina) = New XPQuery(Of tPamRodina)(Uow)
 		Dim lRodina As List(Of DateTime) = (From a In qryRodina
 											Where a.PamKmen.Oid = in_ZamestnanecOid AndAlso
-			a.TypOsoby = enumTypOsoby.Deti
+			a.TypOsoby = enumTypOsoby.Dieťa
 											Order By a.DatumNarodenia Descending
 											Select a.DatumNarodenia Take 1).ToList
 
