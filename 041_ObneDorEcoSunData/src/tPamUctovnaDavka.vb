@@ -10,7 +10,7 @@ Imports ObneDor.Fw.Base.System.Linq.Dynamic
 ''' line per posting rule, or per cost centre, whose amount is not zero. Deleting the batch deletes
 ''' that document.
 ''' </summary>
-<NazovTabulky("Účtovná dávka PAM", "Účtovné dávky PAM"), TypTabulky(Ciselnik:=TypTabulkyAttribute.Ciselnik.Nie), Aplikacia(Fw.Base.eAplikaciaTyp.FwWinFormEcoSunPAM)>
+<NazovTabulky("Účtovná dávka PAM", "Účtovné dávky PAM"), TypTabulky(TypTabulkyAttribute.Ciselnik.Nie), Aplikacia(Fw.Base.eAplikaciaTyp.FwWinFormEcoSunPAM)>
 Public Class tPamUctovnaDavka
     Inherits XpoEcoSunRocna
     Public Sub New(ByVal session As UnitOfWorkEcoSun)
