@@ -55,6 +55,22 @@ Public Class tVykazSocPoistPrilNepravidelny
         End Set
     End Property
 
+    ''' <summary>
+    ''' iMesiac and iRok under the names that criteria, NameOf and SetPropertyValue use.
+    ''' </summary>
+    <PersistentAlias("iMesiac")>
+    Public ReadOnly Property Mesiac As Integer
+        Get
+            Return iMesiac
+        End Get
+    End Property
+    <PersistentAlias("iRok")>
+    Public ReadOnly Property Rok As Integer
+        Get
+            Return iRok
+        End Get
+    End Property
+
 
     ''' <summary>
     ''' MesiacSpatne and RokSpatne hold the period the row refers back to, which can differ from
