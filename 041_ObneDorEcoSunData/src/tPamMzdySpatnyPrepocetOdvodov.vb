@@ -8,7 +8,7 @@ Imports ObneDor.Fw.Data.FunkcieDatabazy
 ''' Spätný prepočet odvodov
 ''' </summary>
 <NazovTabulky("Spätný prepočet odvodu", "Spätné prepočty odvodov"),
-  TypTabulky(Ciselnik.NieSystemovyCiselnik),
+  TypTabulky(TypTabulkyAttribute.Ciselnik.NieSystemovyCiselnik),
   Aplikacia(eAplikaciaTyp.EcoSunDX)>
 Public Class tPamMzdySpatnyPrepocetOdvodov : Inherits XpoEcoSun
 
