@@ -190,8 +190,8 @@ Partial Public Class tDanovePriznanieVykazJU
     Public Sub NapocetzHK()
         ' The totals must be loaded before the return is recalculated, so that the recalculation
         ' sees them.
-        NapocetzPenaznehoDennika()
-        NapocetPoistovne()
+        NapocetzPenaznehoDennikaPosunuty()
+        NapocetPoistovnePosunuty()
         PrepocetDP(False, "")
     End Sub
 
