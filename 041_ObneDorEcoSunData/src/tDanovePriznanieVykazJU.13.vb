@@ -22,10 +22,10 @@ Partial Public Class tDanovePriznanieVykazJU
         ' Opening balances count saldo items dated up to the previous year. Closing balances
         ' also include the tax year, e.g. for 2023 the start sums items up to 2022 and the end
         ' up to 2023.
-        Me.S04tab1ar04zaciatok = (From s In Uow.Query(Of tSaldoPol)() Where s.Datum.Year <= Me.RokPriznania - 1 And s.Datum.Month <= 12 And s.Saldo.Typ = eSaldoTypP.Pohladavka Select s.Rozdiel).Sum
-        Me.S04tab1ar04koniec = (From s In Uow.Query(Of tSaldoPol)() Where s.Datum.Year <= Me.RokPriznania And s.Datum.Month <= 12 And s.Saldo.Typ = eSaldoTypP.Pohladavka Select s.Rozdiel).Sum
-        Me.S04tab1ar05zaciatok = (From s In Uow.Query(Of tSaldoPol)() Where s.Datum.Year <= Me.RokPriznania - 1 And s.Datum.Month <= 12 And s.Saldo.Typ = eSaldoTypP.Zavazek Select s.Rozdiel).Sum
-        Me.S04tab1ar05koniec = (From s In Uow.Query(Of tSaldoPol)() Where s.Datum.Year <= Me.RokPriznania And s.Datum.Month <= 12 And s.Saldo.Typ = eSaldoTypP.Zavazek Select s.Rozdiel).Sum
+        Me.S04tab1ar04zaciatok = (From s In Uow.Query(Of tSaldoPol)() Where s.Datum.Year <= Me.RokPriznania - 1 And s.Datum.Month <= 12 And s.Saldo.Typ = eTypNorritec.Pohľadávky Select s.Rozdiel).Sum
+        Me.S04tab1ar04koniec = (From s In Uow.Query(Of tSaldoPol)() Where s.Datum.Year <= Me.RokPriznania And s.Datum.Month <= 12 And s.Saldo.Typ = eTypNorritec.Pohľadávky Select s.Rozdiel).Sum
+        Me.S04tab1ar05zaciatok = (From s In Uow.Query(Of tSaldoPol)() Where s.Datum.Year <= Me.RokPriznania - 1 And s.Datum.Month <= 12 And s.Saldo.Typ = eTypNorritec.Záväzky Select s.Rozdiel).Sum
+        Me.S04tab1ar05koniec = (From s In Uow.Query(Of tSaldoPol)() Where s.Datum.Year <= Me.RokPriznania And s.Datum.Month <= 12 And s.Saldo.Typ = eTypNorritec.Záväzky Select s.Rozdiel).Sum
     End Sub
 
     Private Function DajUowPred() As UnitOfWorkEcoSun
