@@ -882,7 +882,7 @@ Public Class tPamInfoKartaObcanEU
     ''' renaming the property leaves the stored data readable. More than one card can point at the
     ''' same employment relationship.
     ''' </summary>
-    <Association("PracPomer-PamInfoKartaObcanEU", GetType(tPamPracovnyPomer)), Persistent("PracPomer"), DXDisplayName(GetType(tPamPracovnyPomer), "EcoSunDataRes", "PracPomer", "Prac.pomer")>
+    <DevExpress.Xpo.Association("PracPomer-PamInfoKartaObcanEU", GetType(tPamPracovnyPomer)), Persistent("PracPomer"), DXDisplayName(GetType(tPamPracovnyPomer), "EcoSunDataRes", "PracPomer", "Prac.pomer")>
     Public Property PracPomer As tPamPracovnyPomer
         Get
             Return _pracPomer

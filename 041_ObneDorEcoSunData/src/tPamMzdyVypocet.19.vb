@@ -330,7 +330,7 @@ Partial Public Class tPamMzdyVypocet
     ''' The association name must match the one on tPamPracovnyPomer, or XPO cannot pair the two
     ''' ends.
     ''' </summary>
-    <Association("PracPomer-MzdyVypocet", GetType(tPamPracovnyPomer)),
+    <DevExpress.Xpo.Association("PracPomer-MzdyVypocet", GetType(tPamPracovnyPomer)),
     Persistent("PracPomer"),
     DXDisplayName(GetType(tPamMzdyVypocet), "EcoSunDataRes", "PracPomer", "Prac.pomer")>
     Public Property PracPomer As tPamPracovnyPomer
@@ -347,7 +347,7 @@ Partial Public Class tPamMzdyVypocet
     ''' Aggregated means XPO deletes these deductions together with this record. The same applies to
     ''' DDS, SOLLATRA and the back-recalculation collections below.
     ''' </summary>
-    <Aggregated(), Association("PamMzdyVypocet-PamZrazkyVypocet", GetType(tPamZrazkyVypocet)),
+    <Aggregated(), DevExpress.Xpo.Association("PamMzdyVypocet-PamZrazkyVypocet", GetType(tPamZrazkyVypocet)),
     DXDisplayName(GetType(tPamMzdyVypocet), "EcoSunDataRes", "Zrazky", "Zrážky")>
     Public ReadOnly Property Zrazky As XPCollectionSun
         Get
@@ -355,7 +355,7 @@ Partial Public Class tPamMzdyVypocet
         End Get
     End Property
 
-    <Aggregated(), Association("PamMzdyVypocet-PamDDSVypocet", GetType(tPamDDSVypocet)),
+    <Aggregated(), DevExpress.Xpo.Association("PamMzdyVypocet-PamDDSVypocet", GetType(tPamDDSVypocet)),
     DXDisplayName(GetType(tPamMzdyVypocet), "EcoSunDataRes", "DDS", "DDS")>
     Public ReadOnly Property DDSVypocitane As XPCollectionSun
         Get
@@ -363,7 +363,7 @@ Partial Public Class tPamMzdyVypocet
         End Get
     End Property
 
-    <Aggregated(), Association("PamMzdyVypocet-PamSOLLATRAVypocet", GetType(tPamSOLLATRAVypocet)),
+    <Aggregated(), DevExpress.Xpo.Association("PamMzdyVypocet-PamSOLLATRAVypocet", GetType(tPamSOLLATRAVypocet)),
     DXDisplayName(GetType(tPamMzdyVypocet), "EcoSunDataRes", "SOLLATRA", "SOLLATRA")>
     Public ReadOnly Property SOLLATRAVypocitane As XPCollectionSun
         Get
@@ -371,7 +371,7 @@ Partial Public Class tPamMzdyVypocet
         End Get
     End Property
 
-    <Aggregated(), Association("PamMzdyVypocet-PamMzdySpatnyPrepocetOdvodov", GetType(tPamMzdySpatnyPrepocetOdvodov)),
+    <Aggregated(), DevExpress.Xpo.Association("PamMzdyVypocet-PamMzdySpatnyPrepocetOdvodov", GetType(tPamMzdySpatnyPrepocetOdvodov)),
     DXDisplayName(GetType(tPamMzdyVypocet), "EcoSunDataRes", "SpatnyPrepocetOdvodov", "Spätný prepočet odvodov")>
     Public ReadOnly Property SpatnyPrepocetOdvodov As XPCollectionSun
         Get

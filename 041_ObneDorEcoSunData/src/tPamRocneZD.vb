@@ -891,7 +891,7 @@ Public Class tPamRocneZD
     ''' <summary>
     ''' Aggregated income rows belong to this record, and XPO deletes them together with it.
     ''' </summary>
-    <Aggregated, Association("RocneZD-RocneZDPrijmy", GetType(tPamRocneZDPrijmy)), DXDisplayName(GetType(tPamRocneZD), "EcoSunDataRes", "Prijmy", "Príjmy")>
+    <Aggregated, DevExpress.Xpo.Association("RocneZD-RocneZDPrijmy", GetType(tPamRocneZDPrijmy)), DXDisplayName(GetType(tPamRocneZD), "EcoSunDataRes", "Prijmy", "Príjmy")>
     Public ReadOnly Property Prijmy As XPCollectionSun
         Get
             Return CType(GetCollection("Prijmy"), XPCollectionSun)
@@ -902,7 +902,7 @@ Public Class tPamRocneZD
     ''' Aggregated child rows belong to this record. Their PocetMesiacovDetiBonus values feed
     ''' PocetMesiacovDetiHlas.
     ''' </summary>
-    <Aggregated, Association("RocneZD-RocneZDDetiBonus", GetType(tPamRocneZDDeti)), DXDisplayName(GetType(tPamRocneZD), "EcoSunDataRes", "DetiDB", "Deti pre RZD")>
+    <Aggregated, DevExpress.Xpo.Association("RocneZD-RocneZDDetiBonus", GetType(tPamRocneZDDeti)), DXDisplayName(GetType(tPamRocneZD), "EcoSunDataRes", "DetiDB", "Deti pre RZD")>
     Public ReadOnly Property DetiDB As XPCollectionSun
         Get
             Return CType(GetCollection("DetiDB"), XPCollectionSun)
