@@ -72,6 +72,10 @@ Partial Public Class VypocetMzdy
                     ZapisOznameniaPriVypocte(lPracPomer, Rok, Mesiac, "Zamestnanec nemá zadanú sociálnu poisťovňu alebo pre ňu nie sú zadané odvody!", True, "")
                 End If
             Else
+                ' NastavitNepravidelnyPrijem2023 reads PocetKalendarnychDni as a day of the month: this employment's
+                ' insured days (VypocitajZakladnuMzduPrePracPomer stored them), or the whole month.
+                Me.PocetKalendarnychDni = CInt(lVypocet.PocetDniNemocenskehoPoistenia)
+                If Me.PocetKalendarnychDni < 1 Then Me.PocetKalendarnychDni = DajPocetKalendarnychDniVMesiaci(Mesiac, Rok)
                 NastavitNepravidelnyPrijem2023(Rok, lVypocet, lPracPomer, lPracPomer.Parametre)
                 OdvodyDoSocPoistovne(lPracPomer, lOdvodySP, lVypocet,
                                      lSumMaxSubeh, lSumMaxMimoSubeh, lSumMinSubeh, lSumMinMimoSubeh,
@@ -140,10 +144,12 @@ Partial Public Class VypocetMzdy
         Return 0
     End Function
 
+
     ''' <summary>
     ''' The month's gross wage components of one employment: the day table (PamCas) from the planning calendar and
-    ''' the absences, the average for compensations, the items from the basic wage items (PrepocitajUlozMzdovePolozky),
-    ''' meal allowance, DDS, the minimum wage check; the results go to DictPamMzdyVypocet / DictPamMzdyVypocetPolozky.
+    ''' the absences, the worked time, the average for compensations, the items from the basic wage items
+    ''' (PrepocitajUlozMzdovePolozky), the compensations of the absences, the working-time account, meal allowance,
+    ''' DDS and the minimum wage check. Results go to DictPamCas, DictPamMzdyVypocet and DictPamMzdyVypocetPolozky.
     ''' </summary>
     ''' <returns>ErrorCode (0 - ok)</returns>
     Public Function VypocitajZakladnuMzduPrePracPomer(in_PracPomer As tPamPracovnyPomer) As Integer
@@ -168,7 +174,7 @@ Partial Public Class VypocetMzdy
         Dim lPrvyDen As New Date(Rok, Mesiac, 1)
         Dim lPoslednyDen As New Date(Rok, Mesiac, lPocetDni)
 
-        ' The item list is rebuilt for this month: items of earlier runs of the same month are dropped.
+        ' The item list is rebuilt for this month: items of an earlier run of the same month are dropped.
         If DictPamMzdyVypocetPolozky.ContainsKey(in_PracPomer.Oid) Then
             DictPamMzdyVypocetPolozky(in_PracPomer.Oid).RemoveAll(Function(x) x.Rok = Rok AndAlso x.Mesiac = Mesiac)
         Else
@@ -176,15 +182,17 @@ Partial Public Class VypocetMzdy
         End If
 
 #Region "Dni poistenia"
-        ' Day flags (index = day of the month) of sickness and health insurance: a day of the employment is insured
-        ' unless an absence clears it (UlozDniNemPoist / UlozDniZdravotnehoPoistenia).
+        ' Day flags (index = day of the month) of sickness and health insurance: each day of the employment is
+        ' insured until an absence clears it (UlozDniNemPoist / UlozDniZdravotnehoPoistenia).
         If Not DictDniNemocenskehoPoistenia.ContainsKey(lZamestnanecOid) Then DictDniNemocenskehoPoistenia.Add(lZamestnanecOid, New Dictionary(Of Guid, Integer()))
         If Not DictDniZdravotnehoPoistenia.ContainsKey(lZamestnanecOid) Then DictDniZdravotnehoPoistenia.Add(lZamestnanecOid, New Dictionary(Of Guid, Integer()))
         Dim lDniNP(lPocetDni) As Integer
         Dim lDniZP(lPocetDni) As Integer
+        Dim lDniPracPomeru(lPocetDni) As Boolean
         For lDen As Integer = 1 To lPocetDni
             Dim lDatum As New Date(Rok, Mesiac, lDen)
             If lDatum >= in_PracPomer.Zaciatok.Date AndAlso (Not in_PracPomer.Koniec.HasValue OrElse in_PracPomer.Koniec.Value = Date.MinValue OrElse lDatum <= in_PracPomer.Koniec.Value.Date) Then
+                lDniPracPomeru(lDen) = True
                 lDniNP(lDen) = 1
                 lDniZP(lDen) = 1
             End If
@@ -193,23 +201,25 @@ Partial Public Class VypocetMzdy
         DictDniZdravotnehoPoistenia(lZamestnanecOid)(in_PracPomer.Oid) = lDniZP
 #End Region
 
-#Region "Pamäťová tabuľka času"
+#Region "Fond pracovného času"
         PamCasClear()
         NulujPremenneNepritomnosti()
         Me.HrubaMzda = 0
-
-        Dim lPlanovanyDennyFond As Decimal = DajPlanovanyDennyFond(in_PracPomer.Parametre)
+        Me.Priemer = 0
         Me.PlanovanyFondHodiny = 0
         Me.PlanovanyFondDni = 0
         Me.Sviatky = 0
         Me.PocetHodNahrZaSviatok = 0
 
-        ' Row PamCas_PlanovanyFond holds the planned hours of each working day of the employment, row PamCas_Smena
-        ' the shift (-1 = no shift), row PamCas_Sviatok the hours of a holiday on a working day.
+        Dim lPlanovanyDennyFond As Decimal = DajPlanovanyDennyFond(in_PracPomer.Parametre)
+
+        ' Row PamCas_PlanovanyFond holds the planned hours of each working day of the employment (holidays on a
+        ' working day included), row PamCas_Smena the shift (-1 = none), row PamCas_Sviatok is -1 on a holiday
+        ' (AbsenciaPredPoSviatku and PrepocitajUlozMzdovePolozky read the rows so).
         Dim lKalendar As tPlanovacieKalendare = CType(in_PracPomer.Parametre.PlanovaciKalendar, tPlanovacieKalendare)
         For lDen As Integer = 1 To lPocetDni
+            If Not lDniPracPomeru(lDen) Then Continue For
             Dim lDatum As New Date(Rok, Mesiac, lDen)
-            If lDniNP(lDen) = 0 Then Continue For
             Dim lHodiny As Decimal = 0
             Dim lSmena As Integer = -1
             Dim lSviatok As Boolean = False
@@ -217,9 +227,11 @@ Partial Public Class VypocetMzdy
                 Dim lDenKalendara As tPlanovaciKalendarDni = EditUOW.FindObject(Of tPlanovaciKalendarDni)(CriteriaOperator.Parse("Kalendare=? And OdDatum>=? And OdDatum<?", lKalendar.Oid, lDatum, lDatum.AddDays(1)))
                 If lDenKalendara IsNot Nothing Then
                     lSmena = CInt(lDenKalendara.DruhSmeny)
-                    lSviatok = Not String.IsNullOrEmpty(lDenKalendara.PopisSviatku)
-                    If lSmena > -1 Then lHodiny = CDec(lDenKalendara.PocetHodin)
-                    If lHodiny = 0 AndAlso lSmena > -1 Then lHodiny = lPlanovanyDennyFond
+                    lSviatok = Not String.IsNullOrEmpty(lDenKalendara.TypSviatku) OrElse Not String.IsNullOrEmpty(lDenKalendara.PopisSviatku)
+                    If lSmena > -1 Then
+                        lHodiny = CDec(lDenKalendara.PocetHodin)
+                        If lHodiny = 0 Then lHodiny = lPlanovanyDennyFond
+                    End If
                 End If
             ElseIf lDatum.DayOfWeek <> DayOfWeek.Saturday AndAlso lDatum.DayOfWeek <> DayOfWeek.Sunday Then
                 lSmena = CInt(enumDruhSmeny.Ranná_smena)
@@ -227,20 +239,30 @@ Partial Public Class VypocetMzdy
             End If
 
             PamCas(PamCas_Smena)(lDen) = lSmena
-            If lSviatok AndAlso lHodiny > 0 Then
-                PamCas(PamCas_Sviatok)(lDen) = lHodiny
-                Me.Sviatky += 1
-                Me.PocetHodNahrZaSviatok += lHodiny
-            ElseIf lHodiny > 0 Then
+            If lHodiny > 0 Then
                 PamCas(PamCas_PlanovanyFond)(lDen) = lHodiny
                 Me.PlanovanyFondHodiny += lHodiny
                 Me.PlanovanyFondDni += 1
+                If lSviatok Then
+                    PamCas(PamCas_Sviatok)(lDen) = -1
+                    Me.Sviatky += 1
+                End If
             End If
         Next
+
+        ' The employment's record of this month; AbsenciaPredPoSviatku reads its PlanovanyDennyFond.
+        If Not DictPamMzdyVypocet.ContainsKey(lZamestnanecOid) Then DictPamMzdyVypocet.Add(lZamestnanecOid, New Dictionary(Of Guid, PamMzdyVypocet))
+        Dim lPamMzdyVypocet As New PamMzdyVypocet
+        lPamMzdyVypocet.PlanovanyDennyFond = lPlanovanyDennyFond
+        lPamMzdyVypocet.Prvy = Not DictPamMzdyVypocet(lZamestnanecOid).Any(Function(x) x.Key <> in_PracPomer.Oid AndAlso x.Value.Prvy)
+        lPamMzdyVypocet.Dohodar = Not "10,20,30,".Contains(CInt(in_PracPomer.Parametre.DruhPracovnehoPomeru).ToString)
+        lPamMzdyVypocet.ZahranicnaLegislativa = in_PracPomer.Parametre.PodlaZahrLegislativy
+        DictPamMzdyVypocet(lZamestnanecOid)(in_PracPomer.Oid) = lPamMzdyVypocet
 #End Region
 
 #Region "Neprítomnosti"
-        ' Absences of the employment that overlap the month go into the day table, one row per kind.
+        ' Absences of the employment that overlap the month go into the day table, one row per kind: hours on the
+        ' working days, the absence flag on every calendar day of the absence.
         Dim lNepritomnosti As List(Of tPamNepritomnost) = dc_pamNeprit.Where(Function(c) c.PracPomer.Oid = in_PracPomer.Oid AndAlso c.ObdobieOd <= lPoslednyDen AndAlso (c.ObdobieDo >= lPrvyDen OrElse c.ObdobieDo.Year = 1)).ToList()
         For Each lNepr As tPamNepritomnost In lNepritomnosti
             Dim lOd As Date = lNepr.ObdobieOd
@@ -251,64 +273,105 @@ Partial Public Class VypocetMzdy
 
             Dim lPolNepr As New ListNepritomnost With {.ObdobieOd = lNepr.ObdobieOd, .ObdobieDo = lNepr.ObdobieDo, .DruhNepritomnosti = lNepr.DruhNepritomnosti,
                                                         .HodinovaNepritomnost = lNepr.HodinovaNepritomnost, .PocetHodin = lNepr.PocetHodin, .Oid = lNepr.Oid}
-            Dim lHodinyNaDen As Decimal = If(lNepr.HodinovaNepritomnost, lNepr.PocetHodin, lPlanovanyDennyFond)
-
-            UlozNepritomnost2(in_PracPomer, lNepr.DruhNepritomnosti, lOd.Day, lDo.Day, lHodinyNaDen, lPolNepr)
+            For lDen As Integer = lOd.Day To lDo.Day
+                If Not lDniPracPomeru(lDen) Then Continue For
+                Dim lHodiny As Decimal = 0
+                If PamCas(PamCas_PlanovanyFond)(lDen) > 0 Then
+                    lHodiny = If(lNepr.HodinovaNepritomnost, lNepr.PocetHodin, PamCas(PamCas_PlanovanyFond)(lDen))
+                End If
+                UlozNepritomnost2(in_PracPomer, lNepr.DruhNepritomnosti, lDen, lDen, lHodiny, lPolNepr)
+            Next
             UlozDniNemPoist(in_PracPomer, lNepr.DruhNepritomnosti, lOd.Day, lDo.Day)
             UlozDniZdravotnehoPoistenia(in_PracPomer, lNepr.DruhNepritomnosti, lOd.Day, lDo.Day)
         Next
 
-        ' Day totals of every absence kind (the totals were zeroed by NulujPremenneNepritomnosti above).
+        ' An absence right before or after a holiday is copied onto the holiday (before the day totals).
+        AbsenciaPredPoSviatku(in_PracPomer)
+
+        Dim lDniDovolenky As Integer = 0
         For lDen As Integer = 1 To lPocetDni
             NaplnPamCasNepritomnostami(lDen)
             NaplnPamCasNepritomnostamiMimoFond(lDen)
-        Next
+            Me.Dovolenka += PamCas(PamCas_RiadnaDovolenka)(lDen)
+            If PamCas(PamCas_RiadnaDovolenka)(lDen) > 0 Then lDniDovolenky += 1
 
-        ' Absence just before or after a holiday takes the holiday compensation away.
-        AbsenciaPredPoSviatku(in_PracPomer)
+            ' A holiday on a working day with no absence on it is paid as holiday compensation.
+            If PamCas(PamCas_Sviatok)(lDen) = -1 AndAlso PamCas(PamCas_PlanovanyFond)(lDen) > 0 AndAlso PamCas(PamCas_Nepritomny)(lDen) = 0 AndAlso
+               PamCas(PamCas_Absencia)(lDen) = 0 AndAlso PamCas(PamCas_AbsenciaBezKrateniaDovolenky)(lDen) = 0 AndAlso PamCas(PamCas_AbsenciaKratenieDov2Dni)(lDen) = 0 Then
+                Me.PocetHodNahrZaSviatok += PamCas(PamCas_PlanovanyFond)(lDen)
+            End If
+        Next
 #End Region
 
 #Region "Odpracovaný čas"
-        Me.OdpracovaneHodiny = Me.PlanovanyFondHodiny
+        ' Worked days: working days that are no holiday and have no absence filling the day.
         Me.OdpracovaneDni = 0
         For lDen As Integer = 1 To lPocetDni
-            If PamCas(PamCas_PlanovanyFond)(lDen) > 0 AndAlso PamCas(PamCas_Nepritomny)(lDen) = 0 Then Me.OdpracovaneDni += 1
+            If PamCas(PamCas_PlanovanyFond)(lDen) > 0 AndAlso PamCas(PamCas_Sviatok)(lDen) = 0 AndAlso PamCas(PamCas_Nepritomny)(lDen) = 0 AndAlso
+               PamCas(PamCas_NepritomnySpolu)(lDen) < PamCas(PamCas_PlanovanyFond)(lDen) Then
+                Me.OdpracovaneDni += 1
+            End If
         Next
-        ' Holiday compensation hours and the hourly absences are deducted from the fund.
+        ' Worked hours: the fund less holiday compensation hours and the absences (OdpocitajZOdpracovanychHodin);
+        ' leave hours, which it does not list, are taken off as well.
+        Me.OdpracovaneHodiny = Me.PlanovanyFondHodiny
         OdpocitajZOdpracovanychHodin(in_PracPomer)
+        Me.OdpracovaneHodiny -= Me.Dovolenka
+        If Me.OdpracovaneHodiny < 0 Then Me.OdpracovaneHodiny = 0
+
+        ' Calendar days of sickness insurance of the month (stored as PocetDniNemocenskehoPoistenia).
+        Me.PocetKalendarnychDni = DictDniNemocenskehoPoistenia(lZamestnanecOid)(in_PracPomer.Oid).Sum()
 
         DictPamCas(in_PracPomer.Oid) = PamCas
 #End Region
 
-        ' The employment's record of this month (the structure is filled by DoplnDoPamMzdyVypocetHodnoty).
-        If Not DictPamMzdyVypocet.ContainsKey(lZamestnanecOid) Then DictPamMzdyVypocet.Add(lZamestnanecOid, New Dictionary(Of Guid, PamMzdyVypocet))
-        Dim lPamMzdyVypocet As New PamMzdyVypocet
-        lPamMzdyVypocet.Prvy = Not DictPamMzdyVypocet(lZamestnanecOid).Values.Any(Function(x) x.Prvy)
-        lPamMzdyVypocet.Dohodar = Not "10,20,30,".Contains(CInt(in_PracPomer.Parametre.DruhPracovnehoPomeru).ToString)
-        lPamMzdyVypocet.ZahranicnaLegislativa = in_PracPomer.Parametre.PodlaZahrLegislativy
-        DictPamMzdyVypocet(lZamestnanecOid)(in_PracPomer.Oid) = DoplnDoPamMzdyVypocetHodnoty(in_PracPomer, lPamMzdyVypocet)
+        ' Average for compensations of the month (as SpracujOstatneOdchylky_nahrady asks for it).
+        NastavPriemerNaNahrady(in_PracPomer, DatoveFunkciePAM.DajKvartal(Mesiac), Rok, lPamMzdyVypocet)
 
-        ' Average earnings for compensations (quarterly), needed by the compensation items.
-        VypocitajPriemerNaNahradu(in_PracPomer)
+        lPamMzdyVypocet = DoplnDoPamMzdyVypocetHodnoty(in_PracPomer, lPamMzdyVypocet)
+        lPamMzdyVypocet.DovolenkaDniAktMes = lDniDovolenky
+        DictPamMzdyVypocet(lZamestnanecOid)(in_PracPomer.Oid) = lPamMzdyVypocet
 
 #Region "Mzdové položky"
-        ' Items of the employment's basic wage items (tariff wage, bonuses, overtime).
-        PrepocitajUlozMzdovePolozky(in_PracPomer, DictPamMzdyVypocet(lZamestnanecOid)(in_PracPomer.Oid).NadcasHodEvidencia)
+        ' Items of the employment's basic wage items (tariff wage, bonuses, overtime) from the worked time.
+        PrepocitajUlozMzdovePolozky(in_PracPomer, lPamMzdyVypocet.NadcasHodEvidencia)
 
         Dim lPolozky As List(Of PamMzdyVypocetPolozky) = DictPamMzdyVypocetPolozky(in_PracPomer.Oid)
         lPamMzdyVypocet = DictPamMzdyVypocet(lZamestnanecOid)(in_PracPomer.Oid)
         lPamMzdyVypocet.HrubaMzda = lPolozky.FindAll(Function(x) x.Rok = Rok AndAlso x.Mesiac = Mesiac AndAlso x.MzdovaPolozka IsNot Nothing AndAlso x.MzdovaPolozka.HrubaMzda).Sum(Function(c) c.Ciastka)
+
+        ' Compensations of the absences, each under the item its definition names (InicializaciaPam):
+        ' leave M142, ordered leave 60/80/100 % M170/M4170/M5170, Kurzarbeit M4175/M4174, weather M2_170,
+        ' sick days M4930 (after the M129 items, which it offsets), reconditioning stay M4850 (hours) and M4852 (days).
+        If Me.Dovolenka > 0 Then SpracujOstatneOdchylky_nahrady(lPamMzdyVypocet, lPolozky, Me.Dovolenka, "M142", True, 0, in_PracPomer)
+        If Me.Nepritomnost_NariadeneVolno60PercZamestnavatelom > 0 Then SpracujOstatneOdchylky_nahrady(lPamMzdyVypocet, lPolozky, Me.Nepritomnost_NariadeneVolno60PercZamestnavatelom, "M170", True, 0, in_PracPomer)
+        If Me.Nepritomnost_NariadeneVolno80PercZamestnavatelom > 0 Then SpracujOstatneOdchylky_nahrady(lPamMzdyVypocet, lPolozky, Me.Nepritomnost_NariadeneVolno80PercZamestnavatelom, "M4170", True, 0, in_PracPomer)
+        If Me.Nepritomnost_NariadeneVolno100PercZamestnavatelom > 0 Then SpracujOstatneOdchylky_nahrady(lPamMzdyVypocet, lPolozky, Me.Nepritomnost_NariadeneVolno100PercZamestnavatelom, "M5170", True, 0, in_PracPomer)
+        If Me.Nepritomnost_NariadeneVolnoKurzArbeit > 0 Then SpracujOstatneOdchylky_nahrady(lPamMzdyVypocet, lPolozky, Me.Nepritomnost_NariadeneVolnoKurzArbeit, "M4175", True, 0, in_PracPomer)
+        If Me.Nepritomnost_NariadeneVolnoKurzArbeit80 > 0 Then SpracujOstatneOdchylky_nahrady(lPamMzdyVypocet, lPolozky, Me.Nepritomnost_NariadeneVolnoKurzArbeit80, "M4174", True, 0, in_PracPomer)
+        If Me.Nepritomnost_PoveternostneVplyvy > 0 Then SpracujOstatneOdchylky_nahrady(lPamMzdyVypocet, lPolozky, Me.Nepritomnost_PoveternostneVplyvy, "M2_170", True, 0, in_PracPomer)
+        If Me.Nepritomnost_SickDays > 0 Then SpracujOstatneOdchylky_nahrady(lPamMzdyVypocet, lPolozky, Me.Nepritomnost_SickDays, "M4930", True, 0, in_PracPomer)
+        If Me.Nepritomnost_HodRekondicnyPobyt > 0 Then SpracujOstatneOdchylky_nahrady(lPamMzdyVypocet, lPolozky, Me.Nepritomnost_HodRekondicnyPobyt, "M4850", True, 0, in_PracPomer)
+        If Me.Nepritomnost_DniRekondicnyPobyt > 0 Then SpracujOstatneOdchylky_nahrady(lPamMzdyVypocet, lPolozky, Me.Nepritomnost_DniRekondicnyPobyt, "M4852", True, 0, in_PracPomer)
+
         Me.HrubaMzda = lPamMzdyVypocet.HrubaMzda
         DictPamMzdyVypocet(lZamestnanecOid)(in_PracPomer.Oid) = lPamMzdyVypocet
+        DictPamMzdyVypocetPolozky(in_PracPomer.Oid) = lPolozky
 
-        ' Meal allowance, supplementary pension saving, the housing contribution bases.
+        ' Working-time account: the day rows first, then the settlement that reads their last date.
+        If in_PracPomer.SledovatKontoPracCasu Then
+            Dim lPracPomerOid As Guid = in_PracPomer.Oid
+            KontoPracovnehoCasu(lPracPomerOid)
+            VyrovnanieKontaPracovnehoCasu(lPracPomerOid)
+        End If
+
+        ' Meal allowance, supplementary pension saving (DDS), the housing contribution bases.
         SpracujFinancnyPrispevokNaStravu(in_PracPomer)
         VypocetDDS(in_PracPomer)
         ZistiVymeriavacieZakladyPrispevkyNaByvanie(in_PracPomer)
 
-        ' Top-up to the minimum wage, then the working-time account.
+        ' Top-up to the minimum wage last, when the gross wage is known.
         KontrolaMinimalnejMzdy(in_PracPomer)
-        VyrovnanieKontaPracovnehoCasu(in_PracPomer.Oid)
 #End Region
 
         Return ErrorCode
