@@ -236,7 +236,7 @@ Partial Public Class tDanovePriznanieVykazJU
         ' The same sums go through the pass for every accounting year overlapping the calendar tax
         ' year.
         PreKazdyUowRozsahuPosunuty(datumOd, datumDo, Sub(u)
-                                                         with_DaneObdobie(u).NapocetzPenaznehoDennika(sumS014, sumS015, sumS016, sumS018, sumS019, sumS020, sumS021, sumS022, sumS023)
+                                                         NapocetzPenaznehoDennika(u, datumOd, datumDo, sumS014, sumS015, sumS016, sumS018, sumS019, sumS020, sumS021, sumS022, sumS023)
                                                      End Sub)
 
         ' Income is rows 014–016 and expenses are rows 018–023. The row totals are kept below as
@@ -254,6 +254,26 @@ Partial Public Class tDanovePriznanieVykazJU
         zDennikaS021 = sumS021
         zDennikaS022 = sumS022
         zDennikaS023 = sumS023
+    End Sub
+
+    ''' <summary>
+    ''' Adds the cash-book columns 14-16 (income) and 18-23 (expenses) of the entries dated within [datumOd, datumDo]
+    ''' that one accounting year's unit of work holds (written from its caller NapocetzPenaznehoDennikaPosunuty).
+    ''' </summary>
+    Private Shared Sub NapocetzPenaznehoDennika(u As UnitOfWorkEcoSun, datumOd As Date, datumDo As Date,
+                                                ByRef sumS014 As Decimal, ByRef sumS015 As Decimal, ByRef sumS016 As Decimal,
+                                                ByRef sumS018 As Decimal, ByRef sumS019 As Decimal, ByRef sumS020 As Decimal,
+                                                ByRef sumS021 As Decimal, ByRef sumS022 As Decimal, ByRef sumS023 As Decimal)
+        Dim lZaznamy = (From s In u.Query(Of tPenaznyDennik)() Where s.Datum >= datumOd And s.Datum <= datumDo).ToList()
+        sumS014 += lZaznamy.Sum(Function(s) s.S014)
+        sumS015 += lZaznamy.Sum(Function(s) s.S015)
+        sumS016 += lZaznamy.Sum(Function(s) s.S016)
+        sumS018 += lZaznamy.Sum(Function(s) s.S018)
+        sumS019 += lZaznamy.Sum(Function(s) s.S019)
+        sumS020 += lZaznamy.Sum(Function(s) s.S020)
+        sumS021 += lZaznamy.Sum(Function(s) s.S021)
+        sumS022 += lZaznamy.Sum(Function(s) s.S022)
+        sumS023 += lZaznamy.Sum(Function(s) s.S023)
     End Sub
 
 #End Region
