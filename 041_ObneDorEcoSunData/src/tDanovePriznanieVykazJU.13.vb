@@ -12,13 +12,13 @@ Partial Public Class tDanovePriznanieVykazJU
         Dim datumdoBU = CDate("31.12." + Me.RokPriznania.ToString)
         ' Only depreciation rows of the tax year count. The start takes the initial tax
         ' balance, the end the remaining tax balance.
-        Me.S04tab1ar01zaciatok = (From s In Uow.Query(Of tOdpisRocnyMajetok)() Where s.Rok = Me.RokPriznania And s.Karta.Typ = eOdpisovanyMajetokTyp.MajetokManu Select s.PociatocnyZostatokDanovy).Sum
-        Me.S04tab1ar01koniec = (From s In Uow.Query(Of tOdpisRocnyMajetok)() Where s.Rok = Me.RokPriznania And s.Karta.Typ = eOdpisovanyMajetokTyp.MajetokManu Select s.ZostatokDanovy).Sum
-        Me.S04tab1ar02zaciatok = (From s In Uow.Query(Of tOdpisRocnyMajetok)() Where s.Rok = Me.RokPriznania And s.Karta.Typ = eOdpisovanyMajetokTyp.MajetokDrobny Select s.PociatocnyZostatokDanovy).Sum
-        Me.S04tab1ar02koniec = (From s In Uow.Query(Of tOdpisRocnyMajetok)() Where s.Rok = Me.RokPriznania And s.Karta.Typ = eOdpisovanyMajetokTyp.MajetokDrobny Select s.ZostatokDanovy).Sum
+        Me.S04tab1ar01zaciatok = (From s In Uow.Query(Of tOdpisRocnyMajetok)() Where s.Rok = Me.RokPriznania And s.Karta.Typ = eMajetokTyp.Hmotný Select s.PociatocnyZostatokDanovy).Sum
+        Me.S04tab1ar01koniec = (From s In Uow.Query(Of tOdpisRocnyMajetok)() Where s.Rok = Me.RokPriznania And s.Karta.Typ = eMajetokTyp.Hmotný Select s.ZostatokDanovy).Sum
+        Me.S04tab1ar02zaciatok = (From s In Uow.Query(Of tOdpisRocnyMajetok)() Where s.Rok = Me.RokPriznania And s.Karta.Typ = eMajetokTyp.Nehmotný Select s.PociatocnyZostatokDanovy).Sum
+        Me.S04tab1ar02koniec = (From s In Uow.Query(Of tOdpisRocnyMajetok)() Where s.Rok = Me.RokPriznania And s.Karta.Typ = eMajetokTyp.Nehmotný Select s.ZostatokDanovy).Sum
         ' Land cards are left out of both the start and end sums.
-        Me.S04tab1ar03zaciatok = (From s In Uow.Query(Of tKarta) Where s.Typ <> eMajetokTyp.MajetokPozemok Select s.A_Hodnota00).Sum
-        Me.S04tab1ar03koniec = (From s In Uow.Query(Of tKarta) Where s.Typ <> eMajetokTyp.MajetokPozemok Select s.A_Hodnota12).Sum
+        Me.S04tab1ar03zaciatok = (From s In Uow.Query(Of tKarta) Where s.Typ <> eTypKarty.Neskladová Select s.A_Hodnota00).Sum
+        Me.S04tab1ar03koniec = (From s In Uow.Query(Of tKarta) Where s.Typ <> eTypKarty.Neskladová Select s.A_Hodnota12).Sum
         ' Opening balances count saldo items dated up to the previous year. Closing balances
         ' also include the tax year, e.g. for 2023 the start sums items up to 2022 and the end
         ' up to 2023.
