@@ -255,7 +255,11 @@ Partial Public Class VypocetMzdy
         Dim lPamMzdyVypocet As New PamMzdyVypocet
         lPamMzdyVypocet.PlanovanyDennyFond = lPlanovanyDennyFond
         lPamMzdyVypocet.Prvy = Not DictPamMzdyVypocet(lZamestnanecOid).Any(Function(x) x.Key <> in_PracPomer.Oid AndAlso x.Value.Prvy)
-        lPamMzdyVypocet.Dohodar = Not "10,20,30,".Contains(CInt(in_PracPomer.Parametre.DruhPracovnehoPomeru).ToString)
+        Select Case in_PracPomer.Parametre.DruhPracovnehoPomeru
+            Case enumDruhPracovnehoPomeru.Dohoda_o_vykonaní_práce, enumDruhPracovnehoPomeru.Dohoda_o_pracovnej_činnosti,
+                 enumDruhPracovnehoPomeru.Dohoda_o_brigádnickej_činnosti_študenta, enumDruhPracovnehoPomeru.Dohoda_Sezonna_Praca
+                lPamMzdyVypocet.Dohodar = True
+        End Select
         lPamMzdyVypocet.ZahranicnaLegislativa = in_PracPomer.Parametre.PodlaZahrLegislativy
         DictPamMzdyVypocet(lZamestnanecOid)(in_PracPomer.Oid) = lPamMzdyVypocet
 #End Region
