@@ -72,10 +72,8 @@ Partial Public Class VypocetMzdy
                     ZapisOznameniaPriVypocte(lPracPomer, Rok, Mesiac, "Zamestnanec nemá zadanú sociálnu poisťovňu alebo pre ňu nie sú zadané odvody!", True, "")
                 End If
             Else
-                ' NastavitNepravidelnyPrijem2023 reads PocetKalendarnychDni as a day of the month: this employment's
-                ' insured days (VypocitajZakladnuMzduPrePracPomer stored them), or the whole month.
-                Me.PocetKalendarnychDni = CInt(lVypocet.PocetDniNemocenskehoPoistenia)
-                If Me.PocetKalendarnychDni < 1 Then Me.PocetKalendarnychDni = DajPocetKalendarnychDniVMesiaci(Mesiac, Rok)
+                ' NastavitNepravidelnyPrijem2023 reads PocetKalendarnychDni as the last day of the month.
+                Me.PocetKalendarnychDni = DajPocetKalendarnychDniVMesiaci(Mesiac, Rok)
                 NastavitNepravidelnyPrijem2023(Rok, lVypocet, lPracPomer, lPracPomer.Parametre)
                 OdvodyDoSocPoistovne(lPracPomer, lOdvodySP, lVypocet,
                                      lSumMaxSubeh, lSumMaxMimoSubeh, lSumMinSubeh, lSumMinMimoSubeh,
@@ -173,6 +171,11 @@ Partial Public Class VypocetMzdy
         Dim lPocetDni As Integer = DajPocetKalendarnychDniVMesiaci(Mesiac, Rok)
         Dim lPrvyDen As New Date(Rok, Mesiac, 1)
         Dim lPoslednyDen As New Date(Rok, Mesiac, lPocetDni)
+        ' Calendar days of the month (PripocitajKalendarneDni and NastavitNepravidelnyPrijem2023 take it as the last day).
+        Me.PocetKalendarnychDni = lPocetDni
+
+        ' Sickness records of the employment are only appended by PripocitajKalendarneDni: a new run starts afresh.
+        If DictPamNemocVypocet.ContainsKey(in_PracPomer.Oid) Then DictPamNemocVypocet.Remove(in_PracPomer.Oid)
 
         ' The item list is rebuilt for this month: items of an earlier run of the same month are dropped.
         If DictPamMzdyVypocetPolozky.ContainsKey(in_PracPomer.Oid) Then
@@ -204,6 +207,8 @@ Partial Public Class VypocetMzdy
 #Region "Fond pracovného času"
         PamCasClear()
         NulujPremenneNepritomnosti()
+        ' DajPocetPracDniZaObdobie (through PripocitajKalendarneDni) reads the day table from DictPamCas.
+        DictPamCas(in_PracPomer.Oid) = PamCas
         Me.HrubaMzda = 0
         Me.Priemer = 0
         Me.PlanovanyFondHodiny = 0
@@ -289,6 +294,22 @@ Partial Public Class VypocetMzdy
             UlozDniZdravotnehoPoistenia(in_PracPomer, lNepr.DruhNepritomnosti, lOd.Day, lDo.Day)
         Next
 
+        ' Sickness, injury and care absences: calendar days split into the benefit ranges (up to 3, 4 to 10, from
+        ' 11 days), one PamNemocVypocet record each, which VypocitajNahraduPrijmu pays later.
+        Dim lNemocVypocty As New List(Of tPamNemocVypocet)
+        For Each lNepr As tPamNepritomnost In lNepritomnosti
+            Select Case lNepr.DruhNepritomnosti
+                Case enumDruhNepritomnosti.Nemoc, enumDruhNepritomnosti.Nemoc_BezNP, enumDruhNepritomnosti.Nemoc_Kratenie_NP,
+                     enumDruhNepritomnosti.Nepracovný_úraz, enumDruhNepritomnosti.Pracovný_úraz,
+                     enumDruhNepritomnosti.Ošetrovné, enumDruhNepritomnosti.Ošetrovné14d, enumDruhNepritomnosti.Ošetrovné90d
+                    Dim lDo3Dni As Decimal = 0
+                    Dim lOd4az10Dni As Decimal = 0
+                    Dim lOd11Dni As Decimal = 0
+                    PripocitajKalendarneDni(lNepr.Oid, lNemocVypocty, in_PracPomer, lNepr.DruhNepritomnosti, lNepr.ObdobieOd,
+                                            If(lNepr.ObdobieDo.Year = 1, Nothing, lNepr.ObdobieDo), lDo3Dni, lOd4az10Dni, lOd11Dni)
+            End Select
+        Next
+
         ' An absence right before or after a holiday is copied onto the holiday (before the day totals).
         AbsenciaPredPoSviatku(in_PracPomer)
 
@@ -323,10 +344,6 @@ Partial Public Class VypocetMzdy
         Me.OdpracovaneHodiny -= Me.Dovolenka
         If Me.OdpracovaneHodiny < 0 Then Me.OdpracovaneHodiny = 0
 
-        ' Calendar days of sickness insurance of the month (stored as PocetDniNemocenskehoPoistenia).
-        Me.PocetKalendarnychDni = DictDniNemocenskehoPoistenia(lZamestnanecOid)(in_PracPomer.Oid).Sum()
-
-        DictPamCas(in_PracPomer.Oid) = PamCas
 #End Region
 
         ' Average for compensations of the month (as SpracujOstatneOdchylky_nahrady asks for it).
