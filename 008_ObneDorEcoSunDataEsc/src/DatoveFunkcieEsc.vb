@@ -669,9 +669,9 @@ Public Class DatoveFunkcieEsc
 		columns = {"DruhVtz,Druh,Vykonavatel"}
 		Dim lCisDefiniciePrehladok As New TabulkaCiselnika(lAplikaciaData, lHeader, columns,
 														 GetType(tCisDefiniciePrehliadky), New UnitOfWorkEcoSun(lAplikaciaData))
-		lCisDefiniciePrehladok.PridajRiadok({CInt(EnumDruhVTZ.Vyhradne_technicke_zariadenie).ToString(), Konstanty.STR_Zariadenie, Konstanty.STR_VykonavatelReviznyTechnik})
-		lCisDefiniciePrehladok.PridajRiadok({CInt(EnumDruhVTZ.Vyhradne_technicke_zariadenie).ToString(), Konstanty.STR_Rozvod, Konstanty.STR_VykonavatelReviznyTechnik})
-		lCisDefiniciePrehladok.PridajRiadok({CInt(EnumDruhVTZ.Vyhradne_technicke_zariadenie).ToString(), Konstanty.STR_Bleskozvod, Konstanty.STR_VykonavatelOpravnenaOsoba})
+		lCisDefiniciePrehladok.PridajRiadok({CInt(EnumDruhVTZ.Elektrické).ToString(), Konstanty.STR_Zariadenie, Konstanty.STR_VykonavatelReviznyTechnik})
+		lCisDefiniciePrehladok.PridajRiadok({CInt(EnumDruhVTZ.Elektrické).ToString(), Konstanty.STR_Rozvod, Konstanty.STR_VykonavatelReviznyTechnik})
+		lCisDefiniciePrehladok.PridajRiadok({CInt(EnumDruhVTZ.Elektrické).ToString(), Konstanty.STR_Bleskozvod, Konstanty.STR_VykonavatelOpravnenaOsoba})
 	End Sub
 
 
