@@ -40,7 +40,7 @@ Public Class tZamestnavatelia
     <Indexed()>
     <DXDisplayName(GetType(tZamestnavatelia), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
     <GroupField("Systémové polia")>
-    Public Property iPoradieRiadku() As Decimal
+    Public Property iPoradieRiadku() As Decimal Implements IPoradie.iPoradieRiadku
         Get
             Return _PoradieRiadku
         End Get
@@ -138,7 +138,7 @@ Public Class tDohodaOPriezviskachDeti
     <Indexed()>
     <DXDisplayName(GetType(tDohodaOPriezviskachDeti), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
     <GroupField("Systémové polia")>
-    Public Property iPoradieRiadku() As Decimal
+    Public Property iPoradieRiadku() As Decimal Implements IPoradie.iPoradieRiadku
         Get
             Return _PoradieRiadku
         End Get
@@ -207,7 +207,7 @@ Public Class tDohodaOVierovyzDeti
     <Indexed()>
     <DXDisplayName(GetType(tDohodaOVierovyzDeti), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
     <GroupField("Systémové polia")>
-    Public Property iPoradieRiadku() As Decimal
+    Public Property iPoradieRiadku() As Decimal Implements IPoradie.iPoradieRiadku
         Get
             Return _PoradieRiadku
         End Get
@@ -306,7 +306,7 @@ Public Class tCirkevnyZbor
     <Indexed()>
     <DXDisplayName(GetType(tCirkevnyZbor), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
     <GroupField("Systémové polia")>
-    Public Property iPoradieRiadku() As Decimal
+    Public Property iPoradieRiadku() As Decimal Implements IPoradie.iPoradieRiadku
         Get
             Return _PoradieRiadku
         End Get
@@ -419,7 +419,7 @@ Public Class tVierovyznanie
     <Indexed()>
     <DXDisplayName(GetType(tVierovyznanie), "EcoSunDataRes", "PoradieRiadku", "Poradie riadku")>
     <GroupField("Systémové polia")>
-    Public Property iPoradieRiadku() As Decimal
+    Public Property iPoradieRiadku() As Decimal Implements IPoradie.iPoradieRiadku
         Get
             Return _PoradieRiadku
         End Get

@@ -444,7 +444,7 @@ Public Class tMelvavelDeti
     Private Sub setRodica()
 
         If _Rodic IsNot Nothing Then
-            If _Rodic.Pohlavie = enumPohlavie.Muz Then
+            If _Rodic.Pohlavie = enumPohlavie.Muž Then
                 If NastvujemOtca = False Then
                     If _Dieta IsNot Nothing Then
                         ' The child's flag is raised before Otec is assigned. Keep this order
@@ -467,7 +467,7 @@ Public Class tMelvavelDeti
                 End If
 
 
-            ElseIf _Rodic.Pohlavie = enumPohlavie.Zena Then
+            ElseIf _Rodic.Pohlavie = enumPohlavie.Žena Then
                 If NastvujemMatku = False Then
                     If _Dieta IsNot Nothing Then
                         ' Mirror of the father branch. The child's flag is raised before Matka
@@ -501,14 +501,14 @@ Public Class tMelvavelDeti
         If Not AplikacnaLogikaVypnuta Then
 
             If Rodic IsNot Nothing Then
-                If Me.PohlavieRodica = enumPohlavie.Muz Then
+                If Me.PohlavieRodica = enumPohlavie.Muž Then
                     If Dieta IsNot Nothing Then
                         Dieta.NastvujemOtca = True
                         Dieta.NastvujemMatku = True
                         NastvujemOtca = True
                         Dieta.Otec = Nothing
                     End If
-                ElseIf Me.PohlavieRodica = enumPohlavie.Zena Then
+                ElseIf Me.PohlavieRodica = enumPohlavie.Žena Then
                     If Dieta IsNot Nothing Then
                         Dieta.NastvujemMatku = True
                         Dieta.NastvujemOtca = True

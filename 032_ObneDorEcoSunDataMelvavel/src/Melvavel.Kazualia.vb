@@ -22,7 +22,7 @@ Public Class tMelvavelKonfirmacia
     <NonPersistent()>
     Public Shared GridForm As Type
 
-    Public Sub New(session As ObneDor.Fw.Data.UnitOfWorkEcoSun)
+    Public Sub New(session As UnitOfWorkEcoSun)
         MyBase.New(session)
         ' The validator is registered globally and bound to this record. It carries the
         ' application data of the session.

@@ -44,7 +44,7 @@ Public Class tMelvavelOsobaValidator
         ' New records start as church members, so the congregation and registration-number checks
         ' apply to them from the start.
         Osoba.ClenCirkvi = True
-        ' Unless -1 equals enumPohlavie.Muz or Zena, ValidaciaPohlavie fails until a sex is
+        ' Unless -1 equals enumPohlavie.Muž or Zena, ValidaciaPohlavie fails until a sex is
         ' chosen.
         Osoba.Pohlavie = -1
 
@@ -128,8 +128,8 @@ Public Class tMelvavelOsobaValidator
                             ' The test is case-insensitive. A surname shorter than three
                             ' characters is compared whole.
                             If Right(.Priezvisko, 3).ToUpper.Equals("OVÁ") Then
-                                If .Pohlavie = enumPohlavie.Muz Then
-                                    .Pohlavie = enumPohlavie.Zena
+                                If .Pohlavie = enumPohlavie.Muž Then
+                                    .Pohlavie = enumPohlavie.Žena
                                     .MenilSomUdaje = True
                                 End If
                             End If
@@ -203,7 +203,7 @@ Public Class tMelvavelOsobaValidator
         Public Overrides Function Validacia(BussinessObjekt As XPObjectObneDor) As Boolean
             Me.NastavDefaultChybu()
             With CType(BussinessObjekt, tMelvavelOsoba)
-                If .Pohlavie = enumPohlavie.Muz Or .Pohlavie = enumPohlavie.Zena Then
+                If .Pohlavie = enumPohlavie.Muž Or .Pohlavie = enumPohlavie.Žena Then
                 Else
                     Return False
                 End If
@@ -235,7 +235,7 @@ Public Class tMelvavelOsobaValidator
                 Else
                     ' Duplicates are checked only in edit mode.
                     If Not BussinessObjekt.EditMod Then Return True
-                    If Not BussinessObjekt.ValidaciaDuplicityStlpca("EVidCislo", Nothing) Then
+                    If Not BussinessObjekt.ValidaciaDuplicityStlpca("EVidCislo", CType(Nothing, DevExpress.Data.Filtering.CriteriaOperator)) Then
 
                         Sprava = "Ev.číslo bolo zmenené z dôvodu jeho duplicity"
                         TypChyby = ErrorType.Information

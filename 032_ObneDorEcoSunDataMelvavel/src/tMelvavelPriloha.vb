@@ -119,7 +119,7 @@ Public Class tMelvavelPriloha
 
     <DevExpress.Xpo.Association("Opravnenie-Prilohy")> _
 <DXDisplayName(GetType(tMelvavelPriloha), "EcoSunDataRes", "Opravnenie", "Oprávnenie")> _
-  Public Property Opravnenie() As tOpravneniaOrganizacie Implements iOpravnenia.Opravnenie
+  Public Property Opravnenie() As tOpravneniaOrganizacie
         Get
             Return _Opravnenie
         End Get
