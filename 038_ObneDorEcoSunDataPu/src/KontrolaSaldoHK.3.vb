@@ -89,6 +89,10 @@ Partial Public Class KontrolaSaldoHk
                 Throw New ArgumentException("Maska účtov môže obsahovať číslice, * a ?; viac masiek oddeľte bodkočiarkou.")
             End If
         End Sub
+
+        Public Function VyhovujeMaske(cislo As String) As Boolean
+            Return ZodpovedaMaske(cislo, MaskaUctu)
+        End Function
     End Class
 
     Public Class Ucet

@@ -4,7 +4,7 @@ Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data.Pu
+Namespace Global.ObneDor.EcoSun.Data.Pu
 Partial Public Class KontrolaSaldoHkData
 
     Private Shared Sub NacitajZdroje(uow As UnitOfWorkSelneRix,
