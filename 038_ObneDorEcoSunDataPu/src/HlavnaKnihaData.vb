@@ -239,9 +239,9 @@ Public Class HlavnaKnihaData
 
         ' Rows not recalculated are deleted, except rows of active balance accounts with a
         ' non-zero OkStav00. Those are kept and marked modified so the commit below writes them.
-        Dim zoznamSur As List(Of tHlavnaKniha) = (From h In zoznamNeprepocitat Where h.Ucet.Typ = eTypUctu.SuvahovyAktivna And h.OkStav00 <> 0 Select h).ToList
+        Dim zoznamSur As List(Of tHlavnaKniha) = (From h In zoznamNeprepocitat Where h.Ucet.Typ = eTypUctu.Aktívny And h.OkStav00 <> 0 Select h).ToList
 
-        zoznamNeprepocitat = (From h In zoznamNeprepocitat Where Not (h.Ucet.Typ = eTypUctu.SuvahovyAktivna And h.OkStav00 <> 0) Select h).ToList
+        zoznamNeprepocitat = (From h In zoznamNeprepocitat Where Not (h.Ucet.Typ = eTypUctu.Aktívny And h.OkStav00 <> 0) Select h).ToList
 
         For Each hk As tHlavnaKniha In zoznamSur
             hk.SetModified()
@@ -382,7 +382,7 @@ Public Class HlavnaKnihaData
     Private Sub VynulujZaznamy()
 
         Using uow As New UnitOfWorkEcoSun(oAplikaciaData)
-            Dim zoznamHlavnejKnihy = From h In uow.Query(Of tHlavnaKniha)() Where h.Ucet.Typ = eTypUctu.SuvahovyAktivna
+            Dim zoznamHlavnejKnihy = From h In uow.Query(Of tHlavnaKniha)() Where h.Ucet.Typ = eTypUctu.Aktívny
             Dim zoznamHlavnejKnihyS = (From h In zoznamHlavnejKnihy Select h.Oid).ToList
             Dim zoznamHlavnejKnihySt = zoznamHlavnejKnihyS.ConvertAll(Function(x) "{" & x.ToString & "}").ToArray
             Dim zoznamHlavnejKnihySj As String = String.Join(", ", zoznamHlavnejKnihySt)

@@ -52,7 +52,7 @@ Partial Public Class KontrolaSaldoHkData
             End If
             ' Payment posting uses the collector's account, so a collector on another account than
             ' the header is an error.
-            If su.Where(Function(x) x.Typ = eSaldoPolTyp.zberac).Any(Function(x) x.Ucet <> tu.Ucet) Then
+            If su.Where(Function(x) x.Typ = eSaldoPolTyp.Predpis).Any(Function(x) x.Ucet <> tu.Ucet) Then
                 snimka.Nalezy.Add(New KontrolaSaldoHk.Nalez With {.Kod = "P3", .Zavaznost = "Chyba", .UcetOid = tu.Ucet, .SaldoOid = tu.Oid, .Popis = $"Saldo {tu.CisloDokladu}: účet predpisu sa líši od účtu hlavičky. Účtovanie úhrad používa účet predpisu."})
             End If
         Next
@@ -138,12 +138,12 @@ Partial Public Class KontrolaSaldoHkData
             Dim smer = Math.Sign(CInt(ts.Typ))
             If smer = 0 Then smer = Math.Sign(CInt(ts.Agenda))
             If smer = 0 AndAlso ucty.ContainsKey(ts.Ucet) Then
-                If ucty(ts.Ucet).Typ = eTypUctu.MD Then smer = 1
-                If ucty(ts.Ucet).Typ = eTypUctu.Dal Then smer = -1
+                If ucty(ts.Ucet).Typ = eTypUctu.Aktívny Then smer = 1
+                If ucty(ts.Ucet).Typ = eTypUctu.Pasívny Then smer = -1
             End If
             ' Collector items use Predpis and take group and source from the header. Every other
             ' item uses Uhrada and its own source.
-            Dim bezSmeruPredfaktury = tu.Typ = eSaldoPolTyp.zberac
+            Dim bezSmeruPredfaktury = tu.Typ = eSaldoPolTyp.Predpis
             Dim obsahujeZalohu = Math.Abs(CInt(ts.Typ)) = 2 OrElse Math.Abs(CInt(ts.Agenda)) = 2
 
             Dim novy = New KontrolaSaldoHk.Pohyb With {.Oid = tu.Oid, .SaldoOid = ts.Oid, .UcetOid = ts.Ucet, .OrganizaciaOid = ts.Org, .Partner = ts.Partner, .VS = ts.VarSymbol, .Doklad = ts.CisloDokladu.ToString, .Datum = tu.Datum, .UctovnyDatum = tu.Datum, .Obdobie = KontrolaSaldoHk.CisloObdobia(param.Rok, tu.Datum), .ObdobieDatum = KontrolaSaldoHk.CisloObdobia(param.Rok, tu.Datum), .Predpis = tu.Predpis, .Uhrada = tu.Uhrada, .Mena = If(tu.Mena, If(ts.Mena, "")), .DennikDokladOid = tu.DennikDokladOid, .GroupOid = If(bezSmeruPredfaktury, ts.OidZdroj, tu.Oid), .ZdrojOid = If(bezSmeruPredfaktury, ts.OidZdroj, tu.OidZdroj), .ZdrojTabulka = If(bezSmeruPredfaktury, ts.Tabulka, tu.Tabulka), .RokZdroja = If(bezSmeruPredfaktury, ts.RokZdroja, tu.RokZdroja)}
@@ -183,7 +183,7 @@ Partial Public Class KontrolaSaldoHkData
             ' is positive, there is no bank link, the form is not Preukaz, and the type starts
             ' with 202 or 204 or a receipt is linked.
             Dim prevod = Not bezSmeruPredfaktury AndAlso ((tu.KurzovyRozdiel OrElse bankovaVazba) AndAlso tu.Uhrada < 0 OrElse
-                otacatFiskalUhrady AndAlso smer > 0 AndAlso Not bankovaVazba AndAlso ts.FormaUhrady <> eFormaUhrady.Preukaz AndAlso
+                otacatFiskalUhrady AndAlso smer > 0 AndAlso Not bankovaVazba AndAlso ts.FormaUhrady <> eFormaUhrady.PlatobnaKarta AndAlso
                 (If(ts.TypDokladu, "").StartsWith("202") OrElse If(ts.TypDokladu, "").StartsWith(typDokladuPriPrevode) OrElse tu.ParagonOid <> Guid.Empty))
             ' Both the side and the sign flip. Example: Uhrada -50, bank link, direction 1 starts
             ' on side False with -50 and ends on side True with 50.

@@ -93,13 +93,13 @@ Public Class RocnaUzavierkaPu
         ' Off-balance accounts, zero balances and the HV account itself are left out. The HV
         ' account is the counter-account for costs and revenues below, so it is not closed against
         ' itself.
-        Dim vyslAgregacie = (From h In qHK Where h.Ucet.Typ <> eTypUctu.MimoBilancne And h.OkStav12 <> 0 And h.Ucet IsNot lUcetHV
+        Dim vyslAgregacie = (From h In qHK Where h.Ucet.Typ <> eTypUctu.Podsúvahový And h.OkStav12 <> 0 And h.Ucet IsNot lUcetHV
                              Select h.Ucet, h.HS, h.OkStav12
                              Order By Ucet.Ucet).ToList
         ucetSuv = UowZdroj.GetObjectByOid(Of tUcetAnalytika)(GlobalPu.UcetSuvahovyKonecny)
         'Aktíva
         ImportPriebeh("Generovanie uzatváracej dávky", "Uzatvorenie aktív", String.Empty, 3)
-        Dim lAktiva = vyslAgregacie.Where(Function(x) x.Ucet.Typ = eTypUctu.Aktivny)
+        Dim lAktiva = vyslAgregacie.Where(Function(x) x.Ucet.Typ = eTypUctu.Aktívny)
         Dim lSumaAktiva As Decimal = lAktiva.Sum(Function(x) x.OkStav12)
         ' A positive asset balance sits on the debit side, so the summary row debits ucetSuv with
         ' the total and each asset is credited. For example, assets of 100 and 50 give ucetSuv MD
@@ -111,7 +111,7 @@ Public Class RocnaUzavierkaPu
         Next
         'Pasíva
         ImportPriebeh("Generovanie uzatváracej dávky", "Uzatvorenie pasív", String.Empty, 4)
-        Dim lPasiva = vyslAgregacie.Where(Function(x) x.Ucet.Typ = eTypUctu.Pasivny)
+        Dim lPasiva = vyslAgregacie.Where(Function(x) x.Ucet.Typ = eTypUctu.Pasívny)
         Dim lSumaPasiva As Decimal = lPasiva.Sum(Function(x) x.OkStav12)
         z = PridajPolozkuZatvor(lUzavierkovaDavka, ucetSuv, Nothing, 0, lSumaPasiva)
         z.Poznamka = "Uzatvorenie pasív"
@@ -120,7 +120,7 @@ Public Class RocnaUzavierkaPu
         Next
         'Náklady
         ImportPriebeh("Generovanie uzatváracej dávky", "Uzatvorenie nákladov", String.Empty, 5)
-        Dim lNaklady = vyslAgregacie.Where(Function(x) x.Ucet.Typ = eTypUctu.Naklad)        'Kvôli položkám hospodárskeho výsledku
+        Dim lNaklady = vyslAgregacie.Where(Function(x) x.Ucet.Typ = eTypUctu.Nákladový)        'Kvôli položkám hospodárskeho výsledku
         SumaNaklady = lNaklady.Sum(Function(x) x.OkStav12)
         z = PridajPolozkuZatvor(lUzavierkovaDavka, lUcetHV, Nothing, SumaNaklady, 0)
         z.Poznamka = "Uzatvorenie nákladov"
@@ -129,7 +129,7 @@ Public Class RocnaUzavierkaPu
         Next
         'Výnosy
         ImportPriebeh("Generovanie uzatváracej dávky", "Uzatvorenie výnosov", String.Empty, 6)
-        Dim lVynosy = vyslAgregacie.Where(Function(x) x.Ucet.Typ = eTypUctu.Vynos)        'Kvôli položkám hospodárskeho výsledku
+        Dim lVynosy = vyslAgregacie.Where(Function(x) x.Ucet.Typ = eTypUctu.Výnosový)        'Kvôli položkám hospodárskeho výsledku
         SumaVynosy = lVynosy.Sum(Function(x) x.OkStav12)
         z = PridajPolozkuZatvor(lUzavierkovaDavka, lUcetHV, Nothing, 0, SumaVynosy)
         z.Poznamka = "Uzatvorenie výnosov"
@@ -192,7 +192,7 @@ Public Class RocnaUzavierkaPu
         ' Balances are read from the source year, but rows are written to UowCiel. For this reason
         ' PridajPolozkuOtvor re-fetches the account and HS in UowCiel by Oid.
         qHK = New XPQuery(Of tHlavnaKniha)(UowZdroj)
-        Dim vyslAgregacie = (From h In qHK Where (h.Ucet.Typ = eTypUctu.Aktivny Or h.Ucet.Typ = eTypUctu.Pasivny) And h.OkStav12 <> 0
+        Dim vyslAgregacie = (From h In qHK Where (h.Ucet.Typ = eTypUctu.Aktívny Or h.Ucet.Typ = eTypUctu.Pasívny) And h.OkStav12 <> 0
                              Select h.Ucet, h.HS, h.OkStav12
                              Order By Ucet.Ucet).ToList
         ucetSuv = UowCiel.GetObjectByOid(Of tUcetAnalytika)(GlobalPu.UcetSuvahovyZaciatocny)
@@ -200,7 +200,7 @@ Public Class RocnaUzavierkaPu
         ImportPriebeh("Generovanie otváracej dávky", "Otvorenie aktív", String.Empty, 11)
         ' Accounts whose number starts with lUcetHVVSchvalovani are left out of both sides. The
         ' result is opened instead on GlobalPu.UcetSchvalovanieHV below.
-        Dim lAktiva = vyslAgregacie.Where(Function(x) x.Ucet.Typ = eTypUctu.Aktivny And Not x.Ucet.Ucet.StartsWith(lUcetHVVSchvalovani))
+        Dim lAktiva = vyslAgregacie.Where(Function(x) x.Ucet.Typ = eTypUctu.Aktívny And Not x.Ucet.Ucet.StartsWith(lUcetHVVSchvalovani))
         lSumaAktiva = lAktiva.Sum(Function(x) x.OkStav12)
         z = PridajPolozkuOtvor(lOtvaraciaDavka, ucetSuv, Nothing, 0, lSumaAktiva)
         z.Poznamka = "Otvorenie aktív"
@@ -209,7 +209,7 @@ Public Class RocnaUzavierkaPu
         Next
         'Pasíva
         ImportPriebeh("Generovanie otváracej dávky", "Otvorenie pasív", String.Empty, 12)
-        Dim lPasiva = vyslAgregacie.Where(Function(x) x.Ucet.Typ = eTypUctu.Pasivny And Not x.Ucet.Ucet.StartsWith(lUcetHVVSchvalovani))
+        Dim lPasiva = vyslAgregacie.Where(Function(x) x.Ucet.Typ = eTypUctu.Pasívny And Not x.Ucet.Ucet.StartsWith(lUcetHVVSchvalovani))
         lSumaPasiva = lPasiva.Sum(Function(x) x.OkStav12)
         z = PridajPolozkuOtvor(lOtvaraciaDavka, ucetSuv, Nothing, lSumaPasiva, 0)
         z.Poznamka = "Otvorenie pasív"
@@ -237,7 +237,7 @@ Public Class RocnaUzavierkaPu
         ImportPriebeh("Generovanie otváracej dávky", "Otvorenie podsúvahových účtov", String.Empty, 15)
         ' qHK still queries UowZdroj. Off-balance balances do not go into the batch; they are
         ' written straight into the target ledger's Dal00/MaDat00.
-        Dim vyslPodsuvahove = (From h In qHK Where h.Ucet.Typ = eTypUctu.MimoBilancne And h.OkStav12 <> 0
+        Dim vyslPodsuvahove = (From h In qHK Where h.Ucet.Typ = eTypUctu.Podsúvahový And h.OkStav12 <> 0
                                Select h.Ucet, h.HS, h.OkStav12
                                Order By Ucet.Ucet).ToList
         For Each ucetVyslAgregacie In vyslPodsuvahove
@@ -278,8 +278,8 @@ Public Class RocnaUzavierkaPu
             novaPolozka.Datum = UowZdroj.AplikaciaData.ROT.AppRok.RokuKoniec
         End If
         novaPolozka.ObdobieMesiac = 13
-        novaPolozka.Agenda = eDennikAgenda.DennikUcto
-        novaPolozka.Modul = eDennikModul.HlavnaKniha
+        novaPolozka.Agenda = eDennikAgenda.UctovnaDavka
+        novaPolozka.Modul = eDennikModul.ZlozeneZapisy
         novaPolozka.Generovane = Now
         novaPolozka.Ucet = ucet
         novaPolozka.HS = hs
@@ -300,8 +300,8 @@ Public Class RocnaUzavierkaPu
             novaPolozka.Datum = UowCiel.AplikaciaData.ROT.AppRok.RokuZaciatok
         End If
         novaPolozka.ObdobieMesiac = 0
-        novaPolozka.Agenda = eDennikAgenda.DennikUcto
-        novaPolozka.Modul = eDennikModul.HlavnaKniha
+        novaPolozka.Agenda = eDennikAgenda.UctovnaDavka
+        novaPolozka.Modul = eDennikModul.ZlozeneZapisy
         novaPolozka.Generovane = Now
         ' ucet and hs belong to UowZdroj, so they are looked up again by Oid in UowCiel.
         novaPolozka.Ucet = UowCiel.GetObjectByOid(Of tUcetAnalytika)(ucet)
