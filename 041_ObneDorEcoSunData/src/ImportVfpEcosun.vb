@@ -1482,10 +1482,10 @@ Public Class ImportVfpEcosun
                 ' they differ from the converted mark.
                 If NovaOrganizacia.Kategoria1.Nazov <> "D" AndAlso NovaOrganizacia.Kategoria1.Nazov <> oznac Then
 
-                    NovaOrganizacia.Kategoria1 = DatoveFunkcieEcosun.GetKategoriaKontaktu1ByNazov(oznac, limpuow)
+                    NovaOrganizacia.Kategoria1 = DatoveFunkcieEcosun.GetKategoriaKontaktu1ByNazov(oznac, limpuow, True)
                 End If
             Else
-                NovaOrganizacia.Kategoria1 = DatoveFunkcieEcosun.GetKategoriaKontaktu1ByNazov(oznac, limpuow)
+                NovaOrganizacia.Kategoria1 = DatoveFunkcieEcosun.GetKategoriaKontaktu1ByNazov(oznac, limpuow, True)
             End If
 
         End If
@@ -1828,7 +1828,7 @@ Public Class ImportVfpEcosun
             ' A group name starting with "-" is not used as the second category.
             If ObneDorDat Then
                 If Left(SkupOd, 1) <> "-" Then
-                    If Not String.IsNullOrEmpty(SkupOd) Then moja.Kategoria2 = DatoveFunkcieEcosun.GetKategoriaKontaktu2ByNazov(SkupOd, uow)
+                    If Not String.IsNullOrEmpty(SkupOd) Then moja.Kategoria2 = DatoveFunkcieEcosun.GetKategoriaKontaktu2ByNazov(SkupOd, uow, True)
                 End If
 
             End If
@@ -1843,7 +1843,7 @@ Public Class ImportVfpEcosun
             NastavRallevikZdrojVyrobca(uow, moja, Oznac)
 
             If Not String.IsNullOrEmpty(OrgJed.Trim) Then
-                moja.OrganizacnaJednotka = DatoveFunkcieEcosun.GetOrganizacnaJednotkaByNazov(OrgJed, uow)
+                moja.OrganizacnaJednotka = DatoveFunkcieEcosun.GetOrganizacnaJednotkaByNazov(OrgJed, uow, True)
 
 
                 If oAplikaciaData.SpolocneAppData.Oil Then
@@ -1853,7 +1853,7 @@ Public Class ImportVfpEcosun
             End If
 
             If Not String.IsNullOrEmpty(SkupOd.Trim) Then
-                moja.SkupinaPartnerov = DatoveFunkcieEcosun.GetSkupinaPartnerovByNazov(SkupOd, uow)
+                moja.SkupinaPartnerov = DatoveFunkcieEcosun.GetSkupinaPartnerovByNazov(SkupOd, uow, True)
             End If
 
             Dim tel As String
@@ -2198,7 +2198,7 @@ Public Class ImportVfpEcosun
 
             NaplnRoznePrevadzka(uow, lprev, prevd)
             If Not String.IsNullOrEmpty(prevd.p_org_jed.Trim) Then
-                Dim OrganizacnaJednotka As tOrganizacnaJednotka = DatoveFunkcieEcosun.GetOrganizacnaJednotkaByNazov(prevd.p_org_jed, uow)
+                Dim OrganizacnaJednotka As tOrganizacnaJednotka = DatoveFunkcieEcosun.GetOrganizacnaJednotkaByNazov(prevd.p_org_jed, uow, True)
                 lprev.OrganizacnaJednotka = OrganizacnaJednotka
             End If
             lprev = Nothing
@@ -2236,7 +2236,7 @@ Public Class ImportVfpEcosun
             lprev.Web = prevd.p_web
             lprev.EAN = prevd.p_ean
             If Not String.IsNullOrEmpty(prevd.p_org_jed.Trim) Then
-                Dim OrganizacnaJednotka As tOrganizacnaJednotka = DatoveFunkcieEcosun.GetOrganizacnaJednotkaByNazov(prevd.p_org_jed, uow)
+                Dim OrganizacnaJednotka As tOrganizacnaJednotka = DatoveFunkcieEcosun.GetOrganizacnaJednotkaByNazov(prevd.p_org_jed, uow, True)
                 lprev.OrganizacnaJednotka = OrganizacnaJednotka
             End If
             PridajPrevadzkaOsobyCisla(ImportHelper.Organizacia, uow, lprev, prevd, "")
