@@ -9,7 +9,7 @@ Imports System.Xml.Linq
 Imports System.Xml
 
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 ''' <summary>
 ''' Each instance owns one HttpClient, and its default headers are shared by every request from that
 ''' instance. Each API call clears and resets them before posting.
@@ -128,7 +128,7 @@ Public Class ClikerShopAPI
         }
         ' Disposing the writer flushes its buffered output into ms before the rewind.
         ' XmlWriter.Create leaves ms open by default, so it is still readable afterwards.
-        Using xmlWriter = XmlWriter.Create(ms, xmlSettings)
+        Using xmlWriter = System.Xml.XmlWriter.Create(ms, xmlSettings)
             doc.Save(xmlWriter)
         End Using
         ' Rewind so the zip entry is read from the first byte rather than the end of the written

@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Data
 Imports System.IO
 Imports System.Web.Services.Protocols
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
     Module DAFTSoapExtensions
     #Region " Vars "
         ''' <summary>
@@ -48,6 +48,19 @@ Namespace Global.ObneDor.SelneRix.Data
         End Function
 
         Public Overrides Sub ProcessMessage(ByVal message As SoapMessage)
+
+        End Sub
+
+        ' The extension keeps no per-method or per-service data: it only remembers the original stream.
+        Public Overrides Function GetInitializer(ByVal methodInfo As LogicalMethodInfo, ByVal attribute As SoapExtensionAttribute) As Object
+            Return Nothing
+        End Function
+
+        Public Overrides Function GetInitializer(ByVal serviceType As Type) As Object
+            Return Nothing
+        End Function
+
+        Public Overrides Sub Initialize(ByVal initializer As Object)
 
         End Sub
 

@@ -4,16 +4,13 @@ Imports System.Runtime.CompilerServices
 Imports ObneDor.SelneRix.Data.UnitOfWorkSelneRix
 Imports ObneDor.Fw.Translator
 Imports ObneDor.Fw.Win
-Imports saxon = Net.Sf.Saxon
 Imports saxonhe = Saxon.Api
 Imports System.Runtime.Caching
 Imports System.Xml.Xsl
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
     Partial Public Class VypocetTlacakDph
 
-        Public uow As UnitOfWorkSelneRix
-        Public prehladDokladovCollection As Fw.Data.XPCollectionSunDisplay
 
         ''' <summary>
         ''' generuje výstupnú kolekciu

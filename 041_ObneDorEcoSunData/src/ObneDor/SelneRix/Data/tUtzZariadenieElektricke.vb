@@ -4,14 +4,14 @@ Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 ''' <summary>
 ''' Electrical equipment record. It shares the inspection flags and the stored fitness flag of the
 ''' gas and pressure classes.
 ''' </summary>
 <Aplikacia(eAplikaciaTyp.UTZ)> <NazovTabulky("Elektrické zariadenie UTZ", "Elektrické zariadenia UTZ")> <TypTabulky(TypTabulkyAttribute.Ciselnik.rSvetPrevadzka)> _
 Public Class tUtzZariadenieElektricke
-    Inherits ObneDor.SelneRix.Data.tZariadenie
+    Inherits tZariadenie
 
     <NonPersistent()> Public Shared EditForm As Type
     <NonPersistent()> Public Shared GridForm As Type

@@ -5,7 +5,7 @@ Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 ''' <summary>
 ''' Persistent XPO record for one piece of electrical equipment. Inspections, pictures, inspection
 ''' definitions and item lists hang off it through the associations below, and OnSaving derives the
@@ -586,7 +586,7 @@ Namespace Global.ObneDor.SelneRix.Data
         ''' the name used on the tPrehliadka side. This collection also satisfies
         ''' IVtzZariadenie.Prehliadky.
         ''' </summary>
-        <Association("ZariadenieElektricke-Prehliadky", GetType(tPrehliadka))> <DXDisplayName(GetType(tVtzZariadenieElektricke), "SelneRixDataRes", "Prehliadky", "Prehliadky")>
+        <Association("ZariadenieElektricke-Prehliadka", GetType(tPrehliadka))> <DXDisplayName(GetType(tVtzZariadenieElektricke), "SelneRixDataRes", "Prehliadky", "Prehliadky")>
         Public ReadOnly Property Prehliadky As XPCollectionSun Implements IVtzZariadenie.Prehliadky
             Get
                 ' The name passed to GetCollection must equal the property name. The collection
