@@ -298,7 +298,7 @@ Public Class tDph
     ''' Nemá zmysel ukladat do DB, vždy načítam živé.
     ''' Vrati DPH v nasledujucom roku.
     ''' </summary>
-    Default Public ReadOnly Property DphDalsiRok(Optional force As Boolean = False) As tDph
+    Public ReadOnly Property DphDalsiRok(Optional force As Boolean = False) As tDph
         Get
             ' The next-year line is loaded only once per instance. The loaded flag is set
             ' before the PrenosDphRok check, so after a first call without force, later calls
@@ -522,6 +522,7 @@ Public Class tDph
         If gd IsNot Nothing Then kon.CisloDokladu = gd.CisloDokladu
         Return kon
     End Function
+    Private _Kontacie As XPCollectionSun(Of tKontacia)
     Public ReadOnly Property Kontacie() As XPCollectionSun(Of tKontacia)
         Get
             If _Kontacie Is Nothing Then
@@ -934,7 +935,7 @@ Public Class tDph
                 Exit Sub
             End If
 
-            Dim lPV = If(Konstanty.InList(lDoklad.Tpoh, Konstanty.eTpohPrijataDPH), eDphPV.Prijate, eDphPV.Vydane)
+            Dim lPV = If(Konstanty.InList(lDoklad.Tpoh, Konstanty.eTpohPrijataDPH), eDphPV.Daň_na_vstupe, eDphPV.Daň_na_výstupe)
             Dim lZastupcovia = From n In DphKV
                                Where n.Pomer > 0
 
