@@ -557,7 +557,7 @@ Public NotInheritable Class RozuctovanieUhradyJU
                Select Case hladina
                   Case eHladinaDPH.Nulová : baseSum = doklad.ZakladNulova
                   Case eHladinaDPH.Základná
-                     If entitySkupiny.Count(Function(g) g.First().DphSadzba IsNot Nothing AndAlso g.First().DphSadzba.TypDph = eDphTyp.Základná) <> 1 Then _
+                     If Enumerable.Count(entitySkupiny, Function(g) g.First().DphSadzba IsNot Nothing AndAlso g.First().DphSadzba.TypDph = eDphTyp.Základná) <> 1 Then _
                         Throw Chyba("chýba rozpis viacerých základných sadzieb DPH.")
                      baseSum = doklad.ZakladZakladna : dphSum = doklad.DphZakladna
                   Case Else
@@ -811,7 +811,7 @@ Public NotInheritable Class RozuctovanieUhradyJU
          riadok.Poznamka = saldo.DajPoznamkuUhrady()
          riadok.HS = saldo.HS
          riadok.Zakazka = saldo.Zakazka
-         riadok.DennikDoklad.PV = If(snimka.Prijem, ePoklPohyb.Prijem, ePoklPohyb.Vydaj)
+         riadok.DennikDoklad.PV = If(snimka.Prijem, ePoklPohyb.Príjem, ePoklPohyb.Výdaj)
          riadok.DennikDoklad.NastavDruhCislo()
          riadok.Prepocet()
       Finally
