@@ -212,10 +212,10 @@ Partial Public Class DataSpolfunEcoSun
         Select Case pTabulka
             Case GetType(tDokladVE)
                 pTabulka = GetType(tDokladFS)
-                strPodmienka = $"{MCC}Tpoh{MCC} = {Convert.ToInt32(eDP.tpoObjednavkaOdb)}"
+                strPodmienka = $"{MCC}Tpoh{MCC} = {Convert.ToInt32(eTpoh.VE)}"
             Case GetType(tDokladPE)
                 pTabulka = GetType(tDokladFS)
-                strPodmienka = $"{MCC}Tpoh{MCC} = {Convert.ToInt32(eDP.tpoObjednavkaPrij)}"
+                strPodmienka = $"{MCC}Tpoh{MCC} = {Convert.ToInt32(eTpoh.PE)}"
             Case Else
                 strPodmienka = String.Empty
         End Select
@@ -224,7 +224,7 @@ Partial Public Class DataSpolfunEcoSun
 
     Public Shared Sub KontrolaDokladPEVE2Saldo(pADE As AplikaciaDataEcosun, pTyp As Type)
         Dim uow As New UnitOfWorkEcoSun(pADE)
-        Dim D As tDokladBaseSun
+        Dim D As tDokladPEVE
         Dim dSumPredpisov As Decimal
         Dim dPocetSalodProDoc As Integer
         Dim lZoznamOidDokl As New List(Of Guid)

@@ -281,9 +281,9 @@ Partial Public Class DatoveFunkciePAM
                 ' after it, or has no end. Its DruhZamestnania must also be one of the listed
                 ' codes.
                 Dim lWhereCriteria As CriteriaOperator = CriteriaOperator.Parse(String.Format("{0} <= ? And ({1} >= ? Or Isnull({2})) And {3}.{4} In('000','001','002','014')", NameOf(tPamPracovnyPomer.Zaciatok), NameOf(tPamPracovnyPomer.Koniec), NameOf(tPamPracovnyPomer.Koniec), NameOf(tPamPracovnyPomer.DruhZamestnania), NameOf(tPamPracovnyPomer.DruhZamestnania)), lDatum, lDatum)
-                If Not String.IsNullOrEmpty(in_HsString) Then lWhereCriteria = CriteriaOperator.And(lWhereCriteria, DajCriteriaPreStrediskoZoString(in_HsString, String.Format("{0}.{1}.{2}", NameOf(tPamPracovnyPomer.Parametre), NameOf(tPamPracovnyPomerParametre.HS), NameOf(tPamPredkontacia.Nazov))))
-                If lPohlavie Then lWhereCriteria = CriteriaOperator.And(lWhereCriteria, CriteriaOperator.Parse(String.Format("{0}.{1}=?", NameOf(tPamPracovnyPomer.Zamestnanec), NameOf(tZamestnanci.Pohlavie)), lPohlavie))
-                If lKategoria Then lWhereCriteria = CriteriaOperator.And(lWhereCriteria, CriteriaOperator.Parse(String.Format("{0}.{1}.{2}=?", NameOf(tPamPracovnyPomer.Parametre), NameOf(tPamPracovnyPomerParametre.PracovnaFunkcia), NameOf(tPamPracovnaFunkcia.Kategoria)), lKategoria))
+                If Not String.IsNullOrEmpty(in_HsString) Then lWhereCriteria = CriteriaOperator.And(lWhereCriteria, DajCriteriaPreStrediskoZoString(in_HsString, String.Format("{0}.{1}.{2}", NameOf(tPamPracovnyPomer.Parametre), NameOf(tPamPracovnyPomerParametre.HS), NameOf(tHS.Nazov))))
+                If lPohlavie Then lWhereCriteria = CriteriaOperator.And(lWhereCriteria, CriteriaOperator.Parse(String.Format("{0}.{1}=?", NameOf(tPamPracovnyPomer.Zamestnanec), NameOf(tPamKmen.Pohlavie)), lPohlavie))
+                If lKategoria Then lWhereCriteria = CriteriaOperator.And(lWhereCriteria, CriteriaOperator.Parse(String.Format("{0}.{1}.{2}=?", NameOf(tPamPracovnyPomer.Parametre), NameOf(tPamPracovnyPomerParametre.PracovnaFunkcia), NameOf(tCisPracFunkciaPam.Kategoria)), lKategoria))
 
                 ' An absence must still be running after this day (ObdobieDo strictly
                 ' greater), whereas a contract counts through its Koniec day inclusive. An
@@ -292,9 +292,9 @@ Partial Public Class DatoveFunkciePAM
                 ' Only these absence kinds reduce the headcount; any other absence leaves the
                 ' person counted.
                 lWherecriteriaNep = CriteriaOperator.And(lWherecriteriaNep, CriteriaOperator.Parse(String.Format("{0} IN(4,5,3009,3010,1017,211,1014,1015,17,18,61,1086,221,72)", NameOf(tPamNepritomnost.DruhNepritomnosti)))) 'neberiem MD az vtedy ked mu to prislo ze chyba ESS koetad neberiem uz odmeny
-                If Not String.IsNullOrEmpty(in_HsString) Then lWherecriteriaNep = CriteriaOperator.And(lWherecriteriaNep, DajCriteriaPreStrediskoZoString(in_HsString, String.Format("{0}.{1}.{2}.{3}", NameOf(tPamNepritomnost.PracPomer), NameOf(tPamPracovnyPomer.Parametre), NameOf(tPamPracovnyPomerParametre.HS), NameOf(tPamPredkontacia.Nazov))))
-                If lPohlavie Then lWherecriteriaNep = CriteriaOperator.And(lWherecriteriaNep, CriteriaOperator.Parse(String.Format("{0}.{1}.{2}=?", NameOf(tPamNepritomnost.PracPomer), NameOf(tPamPracovnyPomer.Zamestnanec), NameOf(tZamestnanci.Pohlavie)), lPohlavie))
-                If lKategoria Then lWherecriteriaNep = CriteriaOperator.And(lWherecriteriaNep, CriteriaOperator.Parse(String.Format("{0}.{1}.{2}.{3}=?", NameOf(tPamNepritomnost.PracPomer), NameOf(tPamPracovnyPomer.Parametre), NameOf(tPamPracovnyPomerParametre.PracovnaFunkcia), NameOf(tPamPracovnaFunkcia.Kategoria)), lKategoria))
+                If Not String.IsNullOrEmpty(in_HsString) Then lWherecriteriaNep = CriteriaOperator.And(lWherecriteriaNep, DajCriteriaPreStrediskoZoString(in_HsString, String.Format("{0}.{1}.{2}.{3}", NameOf(tPamNepritomnost.PracPomer), NameOf(tPamPracovnyPomer.Parametre), NameOf(tPamPracovnyPomerParametre.HS), NameOf(tHS.Nazov))))
+                If lPohlavie Then lWherecriteriaNep = CriteriaOperator.And(lWherecriteriaNep, CriteriaOperator.Parse(String.Format("{0}.{1}.{2}=?", NameOf(tPamNepritomnost.PracPomer), NameOf(tPamPracovnyPomer.Zamestnanec), NameOf(tPamKmen.Pohlavie)), lPohlavie))
+                If lKategoria Then lWherecriteriaNep = CriteriaOperator.And(lWherecriteriaNep, CriteriaOperator.Parse(String.Format("{0}.{1}.{2}.{3}=?", NameOf(tPamNepritomnost.PracPomer), NameOf(tPamPracovnyPomer.Parametre), NameOf(tPamPracovnyPomerParametre.PracovnaFunkcia), NameOf(tCisPracFunkciaPam.Kategoria)), lKategoria))
 
                 If lSkratenyPracCas Then lWhereCriteria = CriteriaOperator.And(lWhereCriteria, CriteriaOperator.Parse(String.Format("{0}.{1}<{2}.{3}", NameOf(tPamPracovnyPomer.Parametre), NameOf(tPamPracovnyPomerParametre.UvazokHodin), NameOf(tPamPracovnyPomer.Parametre), NameOf(tPamPracovnyPomerParametre.UvazokHodinZP))))
 

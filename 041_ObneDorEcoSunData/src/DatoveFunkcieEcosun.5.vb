@@ -47,7 +47,7 @@ Partial Public Class DatoveFunkcieEcosun
             Dim tabulkaCiselnika As New TabulkaCiselnika(lAplikaciaData, dovolitOdstranit, coZapisovat, povodnyTyp, lUnitWork)
             ' Only the year start date of this record is used; nothing else from it affects the
             ' series.
-            Dim rokData As tRok = lAplikaciaData.ROT.AppRok
+            Dim rokData As AppRok = lAplikaciaData.ROT.AppRok
             ' Right takes the last two characters of the year of the year-start date, so 2024
             ' gives "24". The range therefore follows whatever year ROT.AppRok holds when this
             ' runs, and seeding another year needs that year set first.

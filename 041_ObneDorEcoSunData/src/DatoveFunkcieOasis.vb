@@ -186,7 +186,7 @@ Public Class DatoveFunkcieOasis
                     lOidKatalogu = lKatalog.Oid
                 End If
 
-                Dim lNajdeny As Boolean = lOriginalOID.GetOidOrginal(vTabulka.uow, OriginalOID.HladaneSkupiny.eCisloKatalogu,
+                Dim lNajdeny As Boolean = lOriginalOID.GetOidOrginal(vTabulka.uow, OriginalOID.HladaneSkupiny.KATA,
                                                                      lCislo, lOidKatalogu, lKatalog IsNot Nothing)
 
                 ' Only when the number lookup failed is the card fetched by the key lOidKatalogu
@@ -342,7 +342,7 @@ Public Class DatoveFunkcieOasis
 
                 ' The number "00" is passed both to the FindObject lookup above and to
                 ' GetOidOrginal, so the two must be changed together.
-                Dim lNajdeny As Boolean = lOriginalOID.GetOidOrginal(vTabulka.uow, OriginalOID.HladaneSkupiny.eCisloSkladu, "00",
+                Dim lNajdeny As Boolean = lOriginalOID.GetOidOrginal(vTabulka.uow, OriginalOID.HladaneSkupiny.SKLA, "00",
                                                                      lOidSklad, lSklad IsNot Nothing)
 
                 ' Only when no warehouse has number "00" is it fetched by the key lOidSklad holds

@@ -103,7 +103,7 @@ Partial Public Class DatoveFunkciePAM
 
         ' Finds a wage item whose validity overlaps the current month, with an open end
         ' counting as still valid.
-        lMzd = (lUow.FindObject(Of tPamMzdove)(CriteriaOperator.Parse($"{NameOf(tPamMzdove.PlatnostOd)}<=? And ({NameOf(tPamMzdove.PlatnostDo)}>=? Or Isnull({NameOf(tPamMzdove.PlatnostDo)})) And {NameOf(tPamMzdove.PamPracovnyPomer)}=? And {NameOf(tPamMzdove.MzdovaPolozka)}.{NameOf(tPamMzdPolozka.Kod)}=?",
+        lMzd = (lUow.FindObject(Of tPamMzdove)(CriteriaOperator.Parse($"{NameOf(tPamMzdove.PlatnostOd)}<=? And ({NameOf(tPamMzdove.PlatnostDo)}>=? Or Isnull({NameOf(tPamMzdove.PlatnostDo)})) And {NameOf(tPamMzdove.PamPracovnyPomer)}=? And {NameOf(tPamMzdove.MzdovaPolozka)}.{NameOf(tDefiniciaMzdovaPolozka.Kod)}=?",
                                                                                DatumDo, DatumOd, lOidPracPomer, lDefMzdPolozkaKod)))
         ' With no matching item the result is 0.
         If lMzd IsNot Nothing Then

@@ -60,7 +60,7 @@ Partial Public Class DatoveFunkciePAM
                 ' With more than one employment, an open one whose DruhRLFO type is "ZEC"
                 ' comes first, then any open one, then the latest ended. FindObject returns a
                 ' single match, with no ordering given here.
-                Dim vPP As tPamPracovnyPomer = in_RocneZD.Session.FindObject(GetType(tPamPracovnyPomer), CriteriaOperator.Parse($"{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamPracovnyPomer.Parametre.DruhRLFO)}.{NameOf(CiselnikDruhRLFO.TypZamestnancaSP)}=? And {NameOf(tPamPracovnyPomer.Koniec)} IS NULL", in_RocneZD.Zamestnanec.Oid, "ZEC"))
+                Dim vPP As tPamPracovnyPomer = in_RocneZD.Session.FindObject(GetType(tPamPracovnyPomer), CriteriaOperator.Parse($"{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamPracovnyPomerParametre.DruhRLFO)}.{NameOf(tcisDruhRLFO.TypZamestnancaSP)}=? And {NameOf(tPamPracovnyPomer.Koniec)} IS NULL", in_RocneZD.Zamestnanec.Oid, "ZEC"))
                 If vPP Is Nothing Then
                     vPP = in_RocneZD.Session.FindObject(GetType(tPamPracovnyPomer), CriteriaOperator.Parse($"{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamPracovnyPomer.Koniec)} IS NULL", in_RocneZD.Zamestnanec.Oid))
                     If vPP Is Nothing Then

@@ -169,8 +169,8 @@ Partial Public Class DatoveFunkciePAM
     Private Shared Function DajNasledujuceCisloPokladnicnehoDokladu(in_CiselnyRad As tCiselnyRad, ByVal in_Datum As Date, ByVal in_Cislo As Long) As Long
        If in_CiselnyRad.Maska.IsEmpty Then Return in_Cislo + 1
 
-       Dim cz = in_Cislo.DajCzMasky(in_CiselnyRad.Maska) + 1
-       Return in_CiselnyRad.Maska.DajCislozMasky(in_Datum, True, cz)
+       Dim cz = DataSpolfunEcoSun.DajCzMasky(in_Cislo, in_CiselnyRad.Maska) + 1
+       Return DataSpolfunEcoSun.DajCislozMasky(in_CiselnyRad.Maska, in_Datum, True, cz)
     End Function
 
    ''' <summary>

@@ -13,7 +13,7 @@ Public Class DatoveFunkciePU
         ' With no VAT rate set, the line's VAT and base fields keep their previous values.
         If lPokladna.DphSadzba IsNot Nothing Then
             lPokladna.VydajDPH = Math.Round(Ciastka * lPokladna.DphSadzba.Percento / (100 + lPokladna.DphSadzba.Percento), 2, MidpointRounding.AwayFromZero)
-            Dim uzsadzba1 As SadzbaDPH
+            Dim uzsadzba1 As tDphSadzba
             uzsadzba1 = lPokladna.DphSadzba
             lPokladna.VydajDPH = DatoveFunkcieEcosun.DajDphZCelku(lPokladna.Prijem + lPokladna.Vydaj, uzsadzba1.Percento, eZaokruhlenie.Norma)
             ' The base is the remainder of Ciastka, so base plus VAT always equals Ciastka,

@@ -432,7 +432,7 @@ Public Class DatoveFunkcieUTZ
 									End If
 							End Select
 
-							If lEUP <> enumUdajePrehliadkyUTZ.Žiadny_údaj AndAlso X <> 6 Then
+							If lEUP <> enumUdajePrehliadkyUTZ.Nič AndAlso X <> 6 Then
 								lNazovPrehliadky = lNazovPrehliadky & CType(oZariadenie2.oAplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.UtzOddelovacUdajov
 							End If
 						End If

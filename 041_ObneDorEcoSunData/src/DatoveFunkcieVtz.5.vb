@@ -39,7 +39,7 @@ Partial Public Class DatoveFunkcieVtz
 
                 lDruhNedostatku.Rozpor = lNode.ChildNodes(1).InnerXml
 
-                lDruhNedostatku.TypTerminuOdstranenia = EnumTerminOdstranenia.Do_x_dní
+                lDruhNedostatku.TypTerminuOdstranenia = enumTypTerminuOdstranenia.K_dátumu
 
                 ' Non-numeric or empty days fall back to 0, e.g. "14" gives 14 and "" gives 0.
                 lDruhNedostatku.DniNaOdstranenie = If(IsNumeric(lNode.ChildNodes(5).InnerXml), CInt(lNode.ChildNodes(5).InnerXml), 0)
@@ -98,7 +98,7 @@ Partial Public Class DatoveFunkcieVtz
                     lDruhNedostatku.PopisNedostatku = lNode("TextNedostatku").InnerXml
 
 
-                    lDruhNedostatku.TypTerminuOdstranenia = EnumTerminOdstranenia.Do_x_dní
+                    lDruhNedostatku.TypTerminuOdstranenia = enumTypTerminuOdstranenia.K_dátumu
                     ' Unlike the positional import, the deadline here is fixed at 30 days and the
                     ' severity at "not operable", whatever the file holds.
                     lDruhNedostatku.DniNaOdstranenie = 30

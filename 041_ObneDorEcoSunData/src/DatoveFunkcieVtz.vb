@@ -288,7 +288,7 @@ Partial Public Class DatoveFunkcieVtz
 		' CType throws InvalidCastException unless lAplikaciaData is an AplikaciaDataEcosun.
 		' The V3 drive and control lists are filled only for the historic layout, so other
 		' layouts get no drive list from this method.
-		If CType(lAplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.TypVzhladuVTZ = eTypVzhluduVTZ.Historicky_vzhlad Then
+		If CType(lAplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.TypVzhladuVTZ = enumTypVzhladuVTZ.verzia3 Then
 			'CiselnikDruhyPohonov V3 - stare
 			cesta = lAplikaciaData.DajDefDataXml("DruhyPohonovV3", EnumDefDir.eddSuDefDataTyp, "xml")
 			If My.Computer.FileSystem.FileExists(cesta) Then Call NaplnDruhyPohonovV3(lAplikaciaData, cesta)
@@ -300,7 +300,7 @@ Partial Public Class DatoveFunkcieVtz
 		' The same setting is read again. The historic layout gets V3 deficiency lists for
 		' lifting, pressure and gas equipment only, with none of the CYREZA electrical deficiency
 		' lists. Every other layout gets the general deficiency list plus the electrical ones.
-		If CType(lAplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.TypVzhladuVTZ = eTypVzhluduVTZ.Historicky_vzhlad Then
+		If CType(lAplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.TypVzhladuVTZ = enumTypVzhladuVTZ.verzia3 Then
 			'CiselnikDruhyNedostatkovV3 - stare
 			cesta = lAplikaciaData.DajDefDataXml("DruhyNedostatkovV3Zdvihacie", EnumDefDir.eddSuDefDataTyp, "xml")
 			If My.Computer.FileSystem.FileExists(cesta) Then Call NaplnDruhNedostatkuV3(lAplikaciaData, cesta, EnumDruhVTZ.Zdvíhacie)

@@ -45,13 +45,13 @@ Partial Public Class NastaveniaEcoSunOld : Implements IDisposable
                     _global.NovyVzhladOsoby = True
                     _global.NovyVzhladPripadyFormulare = True
                     _global.NovyVzhladPripadyZoznam = True
-                    _global.TypVzhladuVTZ = eTypVzhladuVTZ.ZoznamAformular
+                    _global.TypVzhladuVTZ = enumTypVzhladuVTZ.verzia3
                     _global.NovyVzhladPrace = True
                     _global.NovyVzhladUlohyFormular = True
                     _global.NepouzivatIDOrganizacie = True
 
                     _global.WebMailyZobrazitPredOdoslanim = True
-                    _global.WebMailySposob = eMailSposobPrijmu.Push
+                    _global.WebMailySposob = 1
                     _global.VtzUzivatelPreNotifikacie = AdminUzivatel
                     ZmenaNastaveni = True
                 Else
