@@ -68,7 +68,7 @@ Public Class KonverziaV2244
 
                         ' The CASE has no ELSE, so a row matching none of the clauses is set to
                         ' null, which it already was.
-                        lUow.ExecuteNonQuery($"Update tHistoriaCeny Set Zdroj = Case When {lCaseClauseKatalog} Then {CInt(eHistoriaCenyZdroj.Katalog)} When {lCaseClauseSklad} Then {CInt(eHistoriaCenyZdroj.Sklad)} When {lCaseClauseSkladKarta} Then {CInt(eHistoriaCenyZdroj.SkladKarta)} End Where Zdroj Is null")
+                        lUow.ExecuteNonQuery($"Update tHistoriaCeny Set Zdroj = Case When {lCaseClauseKatalog} Then {CInt(eHistoriaCenyZdroj.Katalóg)} When {lCaseClauseSklad} Then {CInt(eHistoriaCenyZdroj.Karta)} When {lCaseClauseSkladKarta} Then {CInt(eHistoriaCenyZdroj.Cenník)} End Where Zdroj Is null")
 
                         ' Each year's catalogue table is tried in turn. The first year holding the
                         ' Oid fills the value, and later years skip that row because it is no
@@ -98,9 +98,9 @@ Public Class KonverziaV2244
 
                         ' Zdroj is set in three statements instead of one CASE. Because the
                         ' clauses are exclusive, the result is the same.
-                        lUow.ExecuteNonQuery($"Update tHistoriaCeny Set Zdroj = {CInt(eHistoriaCenyZdroj.Katalog)} Where Zdroj Is null And {lCaseClauseKatalog}")
-                        lUow.ExecuteNonQuery($"Update tHistoriaCeny Set Zdroj = {CInt(eHistoriaCenyZdroj.Sklad)} Where Zdroj Is null And {lCaseClauseSklad}")
-                        lUow.ExecuteNonQuery($"Update tHistoriaCeny Set Zdroj = {CInt(eHistoriaCenyZdroj.SkladKarta)} Where Zdroj Is null And {lCaseClauseSkladKarta}")
+                        lUow.ExecuteNonQuery($"Update tHistoriaCeny Set Zdroj = {CInt(eHistoriaCenyZdroj.Katalóg)} Where Zdroj Is null And {lCaseClauseKatalog}")
+                        lUow.ExecuteNonQuery($"Update tHistoriaCeny Set Zdroj = {CInt(eHistoriaCenyZdroj.Karta)} Where Zdroj Is null And {lCaseClauseSklad}")
+                        lUow.ExecuteNonQuery($"Update tHistoriaCeny Set Zdroj = {CInt(eHistoriaCenyZdroj.Cenník)} Where Zdroj Is null And {lCaseClauseSkladKarta}")
 
                         For Each r In lRoky
                             lUow.ExecuteNonQuery($"Update h Set h.KartaNazov = kat.Nazov From {lTabulka} As h INNER JOIN {GetType(tKatalog).Name}_{r} As kat On h.Katalog = kat.Oid Where h.Katalog Is Not null And h.KartaNazov Is null")
@@ -124,11 +124,11 @@ Public Class KonverziaV2244
                         ' statements.
                         lUow.ExecuteNonQuery($"Update ""{lTabulka}"" h Set h.""Zmenil"" = (Select FIRST 1 u.""LoginMeno"" FROM ""{GetType(tUzivatelBase).Name}"" u WHERE u.""Oid"" = h.""Zodpovedny"") Where h.""Zmenil"" Is Null")
 
-                        lUow.ExecuteNonQuery($"Update ""tHistoriaCeny"" Set ""Zdroj"" = {CInt(eHistoriaCenyZdroj.Katalog)} Where ""Zdroj"" Is null And {lPGCaseClauseKatalog}")
+                        lUow.ExecuteNonQuery($"Update ""tHistoriaCeny"" Set ""Zdroj"" = {CInt(eHistoriaCenyZdroj.Katalóg)} Where ""Zdroj"" Is null And {lPGCaseClauseKatalog}")
 
-                        lUow.ExecuteNonQuery($"Update ""tHistoriaCeny"" Set ""Zdroj"" = {CInt(eHistoriaCenyZdroj.Sklad)} Where ""Zdroj"" Is null And {lPGCaseClauseSklad}")
+                        lUow.ExecuteNonQuery($"Update ""tHistoriaCeny"" Set ""Zdroj"" = {CInt(eHistoriaCenyZdroj.Karta)} Where ""Zdroj"" Is null And {lPGCaseClauseSklad}")
 
-                        lUow.ExecuteNonQuery($"Update ""tHistoriaCeny"" Set ""Zdroj"" = {CInt(eHistoriaCenyZdroj.SkladKarta)} Where ""Zdroj"" Is null And {lPGCaseClauseSkladKarta}")
+                        lUow.ExecuteNonQuery($"Update ""tHistoriaCeny"" Set ""Zdroj"" = {CInt(eHistoriaCenyZdroj.Cenník)} Where ""Zdroj"" Is null And {lPGCaseClauseSkladKarta}")
 
 
                         For Each r In lRoky
