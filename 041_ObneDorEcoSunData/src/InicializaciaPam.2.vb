@@ -62,7 +62,7 @@ Partial Public Class InicializaciaPam
 
         ' The filter is on the year alone, so records for later months of the requested year
         ' are also in the collection.
-        lNastavenia = New XPCollectionSun(Of tNastaveniaPamGlobal)(uow, CriteriaOperator.Parse(String.Format("{0}<=?", NameOf(tNastaveniaPamGlobal.Rok)), in_Rok), lSortingCollection)
+        lNastavenia = New XPCollectionSun(Of tNastaveniaPamGlobal)(uow, CriteriaOperator.Parse(String.Format("{0}<=?", NameOf(tNastaveniaPamGlobal.Rok)), in_Rok), lSortingCollection.ToArray)
 
         ' When no settings exist up to this year, a record with only month and year filled is
         ' created and committed.

@@ -44,7 +44,7 @@ Namespace Global.ObneDor.EcoSun.Data
                 Dim ad As AplikaciaDataSelnerix
                 ad = uow.AplikaciaDataSelneRix
                 ' When this setting is on, the rows set above keep the small placeholder value.
-                If ad.Nastavenia.KoeficientUseknutNaStotiny Then
+                If ad.Nastavenia(ad).KoeficientUseknutNaStotiny Then
                     'ak je vypnute zaokruhlovanie, tak dalsie riadky neocislujeme
                 Else
                     ' The filter takes every row whose report key differs, not only the ones set
