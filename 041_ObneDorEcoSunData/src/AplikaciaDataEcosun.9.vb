@@ -108,7 +108,7 @@ Partial Public Class AplikaciaDataEcosun
             ' evaluated, and the results are joined by LISTAGG with ", ". For example, if
             ' PodmienkaOperaciePred holds "12;15", the codes of operations 12 and 15 are listed.
             ' The match is a Like substring test, so the stored text format decides what matches.
-            Dim PersistMemberInfo As XPAliasedMemberInfo = ClassInfo.CreateAliasedMember("KodyPodmienokOperaciiPred", GetType(String), "[<tVyrobnaOperacia>][(^.PodmienkaOperaciePred Like '%' + ToStr(Oid) + '%')].LISTAGG(Kod, ', ')")
+            Dim PersistMemberInfo As XPAliasedMemberInfo = CreateAliasedMember(ClassInfo, "KodyPodmienokOperaciiPred", GetType(String), "[<tVyrobnaOperacia>][(^.PodmienkaOperaciePred Like '%' + ToStr(Oid) + '%')].LISTAGG(Kod, ', ')")
             PersistMemberInfo.AddAttribute(New System.ComponentModel.DXDisplayNameAttribute(GetType(tVyrobnaOperacia), "EcoSunDataRes", "KodyPodmienokOperaciiPred", "Kódy operácií pred touto operáciou"))
         End If
         If ClassInfo.FindMember("SkenovaniePoznamka") Is Nothing Then

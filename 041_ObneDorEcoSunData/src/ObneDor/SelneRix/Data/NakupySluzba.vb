@@ -201,7 +201,7 @@ Partial Public NotInheritable Class NakupySluzba
             .StavPohybu = stav,
             .Datum = datum.Date,
             .OrganizaciaOid = org,
-            .Sposob = If(rezervacia IsNot Nothing, eSposobPohybuNakupu.Rezervacny, eSposobPohybuNakupu.Bezny)
+            .Sposob = If(rezervacia IsNot Nothing, eSposobPohybuNakupu.Rezervacia, eSposobPohybuNakupu.BezRezervacie)
         }
         polPohyb.PolFS = TryCast(pol, tPolFS)
         polPohyb.PolParagon = TryCast(pol, tParagonPol)
