@@ -5,7 +5,7 @@ Imports System.IO
 Imports System.Xml
 Imports System.Security.Permissions
 Imports DevExpress.Data.Filtering
-Namespace EcoSun.Data.Pam
+Namespace Global.ObneDor.EcoSun.Data
 Partial Public Class DatoveFunkciePAM : Implements IDisposable
     Public Sub ImportCiselnikovStatistikaPam(ByVal lAplikaciaData As ObneDor.Fw.Data.AplikaciaData, ByVal lkonverzie As Konverzie)
         ' The insurance code lists are loaded first, before the statistical lists.
