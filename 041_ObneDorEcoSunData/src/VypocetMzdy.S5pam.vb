@@ -361,6 +361,37 @@ Partial Public Class VypocetMzdy
         lPamMzdyVypocet = DictPamMzdyVypocet(lZamestnanecOid)(in_PracPomer.Oid)
         lPamMzdyVypocet.HrubaMzda = lPolozky.FindAll(Function(x) x.Rok = Rok AndAlso x.Mesiac = Mesiac AndAlso x.MzdovaPolozka IsNot Nothing AndAlso x.MzdovaPolozka.HrubaMzda).Sum(Function(c) c.Ciastka)
 
+        ' The month's deviations of the employment. A supplement (a definition with a time item) whose rate
+        ' VratSadzbuPreVzpocetPriplatku knows is paid for its hours: from the minimum hourly tariff by
+        ' SpracujCasovuOdchylkuZminHodSadzby, or at the tariff-based rate in contributory and budget organisations.
+        ' Another time deviation records its hours; any other deviation is an amount (Hodnota1) under its item.
+        Dim lOdchylky As List(Of tPamOdchylky) = dc_Odchylky.Where(Function(c) c.PracPomer.Oid = in_PracPomer.Oid AndAlso c.iRok = Rok AndAlso c.iMesiac = Mesiac).ToList()
+        For Each lOdchylka As tPamOdchylky In lOdchylky
+            Dim lDefOdchylky As tDefiniciaMzdovaPolozka = lOdchylka.Odchylka
+            If lDefOdchylky Is Nothing Then Continue For
+            If lDefOdchylky.CasovaMzdovaPolozka IsNot Nothing Then
+                Dim lSadzba As Decimal = VratSadzbuPreVzpocetPriplatku(in_PracPomer, lOdchylka)
+                If lSadzba <> 0 Then
+                    Dim lHodnota As Decimal = 0
+                    If TypVlastnejOrganizacie = EnumTypOrganizacie.Prispevkova_organizacia OrElse TypVlastnejOrganizacie = EnumTypOrganizacie.Rozpoctova_organizacia OrElse PamNastaveniaGlobal.MinHodinovaTarifa = 0 Then
+                        TestVytvorenieMzdovejPolozky(lPolozky, VytvorAktualnuDefiniciuMzdovejPolozky(lDefOdchylky.CasovaMzdovaPolozka.Kod, Nothing, 0, 0), lOdchylka.Hodnota1)
+                        lHodnota = Math.Round(lOdchylka.Hodnota1 * lSadzba, 2, MidpointRounding.AwayFromZero)
+                        TestVytvorenieMzdovejPolozky(lPolozky, lDefOdchylky, lHodnota)
+                        If lDefOdchylky.HrubaMzda Then lPamMzdyVypocet.HrubaMzda += lHodnota
+                    Else
+                        ' The rate is percent / 100 x MinHodinovaTarifa (4 places), so the percent comes back exactly.
+                        Dim lPercento As Decimal = Math.Round(lSadzba * 100 / PamNastaveniaGlobal.MinHodinovaTarifa, 2, MidpointRounding.AwayFromZero)
+                        SpracujCasovuOdchylkuZminHodSadzby(lPamMzdyVypocet, lPolozky, lDefOdchylky, lHodnota, lOdchylka, lPercento)
+                    End If
+                Else
+                    SpracujOstatneOdchylky_IbaPrerusenia(in_PracPomer, lPamMzdyVypocet, lPolozky, lOdchylka.Hodnota1, lDefOdchylky.CasovaMzdovaPolozka.Kod)
+                End If
+            Else
+                TestVytvorenieMzdovejPolozky(lPolozky, lDefOdchylky, lOdchylka.Hodnota1)
+                If lDefOdchylky.HrubaMzda Then lPamMzdyVypocet.HrubaMzda += Math.Round(lOdchylka.Hodnota1, 2, MidpointRounding.AwayFromZero)
+            End If
+        Next
+
         ' Compensations of the absences, each under the item its definition names (InicializaciaPam):
         ' leave M142, ordered leave 60/80/100 % M170/M4170/M5170, Kurzarbeit M4175/M4174, weather M2_170,
         ' sick days M4930 (after the M129 items, which it offsets), reconditioning stay M4850 (hours) and M4852 (days).
