@@ -14,7 +14,7 @@ Partial Public Class VypocetMzdy
     ''' </summary>
     ''' <returns>0 - ok, -1 - the run stops (ErrorMessage says why)</returns>
     Public Function VypocitajOdvody(in_ZamestnanecOid As Guid) As Integer
-        If Not DictPamMzdyVypocet.ContainsKey(in_ZamestnanecOid) Then Return 0
+        If DictPamMzdyVypocet Is Nothing OrElse Not DictPamMzdyVypocet.ContainsKey(in_ZamestnanecOid) Then Return 0
 
         Dim lZamestnanec As tPamKmen = EditUOW.FindObject(Of tPamKmen)(CriteriaOperator.Parse("Oid=?", in_ZamestnanecOid))
         If lZamestnanec Is Nothing Then
@@ -158,6 +158,7 @@ Partial Public Class VypocetMzdy
             Return ErrorCode
         End If
 
+        ' The run's working dictionaries are created by the first employment calculated (nothing else creates them).
         If DictPamCas Is Nothing Then DictPamCas = New Dictionary(Of Guid, Decimal()())
         If DictPamMzdyVypocet Is Nothing Then DictPamMzdyVypocet = New Dictionary(Of Guid, Dictionary(Of Guid, PamMzdyVypocet))
         If DictPamMzdyVypocetPolozky Is Nothing Then DictPamMzdyVypocetPolozky = New Dictionary(Of Guid, List(Of PamMzdyVypocetPolozky))
@@ -166,6 +167,13 @@ Partial Public Class VypocetMzdy
         If DictPamNemocVypocet Is Nothing Then DictPamNemocVypocet = New Dictionary(Of Guid, List(Of PamNemocVypocet))
         If DictPamDDSVypocet Is Nothing Then DictPamDDSVypocet = New Dictionary(Of Guid, List(Of PamDDSVypocet))
         If DictPamOznamenieZP Is Nothing Then DictPamOznamenieZP = New Dictionary(Of Guid, List(Of PamOznamenieZP))
+        If DictPamRodinaVypocet Is Nothing Then DictPamRodinaVypocet = New Dictionary(Of Guid, List(Of PamRodinaVypocet))
+        If DictPamZrazky Is Nothing Then DictPamZrazky = New Dictionary(Of Guid, List(Of PamZrazkyVypocet))
+        If DictZrazeneZrazkySpoluZaPracPomery Is Nothing Then DictZrazeneZrazkySpoluZaPracPomery = New Dictionary(Of Guid, Decimal)
+        If DictPamMzdySpatnyPrepocetOdvodovSP Is Nothing Then DictPamMzdySpatnyPrepocetOdvodovSP = New Dictionary(Of Guid, List(Of PamMzdySpatnyPrepocetOdvodovSP))
+        If DictPamMzdySpatnyPrepocetOdvodovZP Is Nothing Then DictPamMzdySpatnyPrepocetOdvodovZP = New Dictionary(Of Guid, List(Of PamMzdySpatnyPrepocetOdvodovZP))
+        If DictSumSubehNepravid Is Nothing Then DictSumSubehNepravid = New Dictionary(Of Date, Dictionary(Of String, Decimal()))
+        If dictPamRozsahPreSP Is Nothing Then dictPamRozsahPreSP = New Dictionary(Of Guid, Dictionary(Of Guid, PamRozsahSP))
 
         Dim lZamestnanecOid As Guid = in_PracPomer.Zamestnanec.Oid
         Dim lPocetDni As Integer = DajPocetKalendarnychDniVMesiaci(Mesiac, Rok)
