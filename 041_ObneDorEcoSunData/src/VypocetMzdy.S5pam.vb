@@ -355,7 +355,10 @@ Partial Public Class VypocetMzdy
 #End Region
 
         ' Average for compensations of the month (as SpracujOstatneOdchylky_nahrady asks for it).
-        NastavPriemerNaNahrady(in_PracPomer, DatoveFunkciePAM.DajKvartal(Mesiac), Rok, lPamMzdyVypocet)
+        ' It moves the quarter and year it is given (ByRef), so it gets copies, not the field Rok.
+        Dim lKvartalPriemeru As Integer = DatoveFunkciePAM.DajKvartal(Mesiac)
+        Dim lRokPriemeru As Integer = Rok
+        NastavPriemerNaNahrady(in_PracPomer, lKvartalPriemeru, lRokPriemeru, lPamMzdyVypocet)
 
         lPamMzdyVypocet = DoplnDoPamMzdyVypocetHodnoty(in_PracPomer, lPamMzdyVypocet)
         lPamMzdyVypocet.DovolenkaDniAktMes = lDniDovolenky
