@@ -197,12 +197,4 @@ Public Module Konstanty
   Public Const HKEYSun As String = "HKEY_CURRENT_USER\Software\ObneDor\"
   Public Const RegSun As String = "Software\ObneDor\"
 
-    ''' <summary>
-    ''' Written from its callers (041 tDoklad): the fixed roundings of prices converted from a foreign
-    ''' currency or discounted: to hundredths (cents), or not at all (999, as eZaokruhlenie.Nezaokrúhlovať).
-    ''' </summary>
-    Public Enum ZaokruhleniaCien
-        SToby = eZaokruhlenie.Stotiny
-        StotinyCent = eZaokruhlenie.Nezaokrúhlovať
-    End Enum
 End Module
