@@ -14,7 +14,7 @@ Partial Public Class VypocetMzdy
     ''' </summary>
     ''' <returns>0 - ok, -1 - the run stops (ErrorMessage says why)</returns>
     Public Function VypocitajOdvody(in_ZamestnanecOid As Guid) As Integer
-        If Not DictPamMzdyVypocet.ContainsKey(in_ZamestnanecOid) Then Return 0
+        If DictPamMzdyVypocet Is Nothing OrElse Not DictPamMzdyVypocet.ContainsKey(in_ZamestnanecOid) Then Return 0
 
         Dim lZamestnanec As tPamKmen = EditUOW.FindObject(Of tPamKmen)(CriteriaOperator.Parse("Oid=?", in_ZamestnanecOid))
         If lZamestnanec Is Nothing Then
@@ -158,6 +158,7 @@ Partial Public Class VypocetMzdy
             Return ErrorCode
         End If
 
+        ' The run's working dictionaries are created by the first employment calculated (nothing else creates them).
         If DictPamCas Is Nothing Then DictPamCas = New Dictionary(Of Guid, Decimal()())
         If DictPamMzdyVypocet Is Nothing Then DictPamMzdyVypocet = New Dictionary(Of Guid, Dictionary(Of Guid, PamMzdyVypocet))
         If DictPamMzdyVypocetPolozky Is Nothing Then DictPamMzdyVypocetPolozky = New Dictionary(Of Guid, List(Of PamMzdyVypocetPolozky))
@@ -166,6 +167,13 @@ Partial Public Class VypocetMzdy
         If DictPamNemocVypocet Is Nothing Then DictPamNemocVypocet = New Dictionary(Of Guid, List(Of PamNemocVypocet))
         If DictPamDDSVypocet Is Nothing Then DictPamDDSVypocet = New Dictionary(Of Guid, List(Of PamDDSVypocet))
         If DictPamOznamenieZP Is Nothing Then DictPamOznamenieZP = New Dictionary(Of Guid, List(Of PamOznamenieZP))
+        If DictPamRodinaVypocet Is Nothing Then DictPamRodinaVypocet = New Dictionary(Of Guid, List(Of PamRodinaVypocet))
+        If DictPamZrazky Is Nothing Then DictPamZrazky = New Dictionary(Of Guid, List(Of PamZrazkyVypocet))
+        If DictZrazeneZrazkySpoluZaPracPomery Is Nothing Then DictZrazeneZrazkySpoluZaPracPomery = New Dictionary(Of Guid, Decimal)
+        If DictPamMzdySpatnyPrepocetOdvodovSP Is Nothing Then DictPamMzdySpatnyPrepocetOdvodovSP = New Dictionary(Of Guid, List(Of PamMzdySpatnyPrepocetOdvodovSP))
+        If DictPamMzdySpatnyPrepocetOdvodovZP Is Nothing Then DictPamMzdySpatnyPrepocetOdvodovZP = New Dictionary(Of Guid, List(Of PamMzdySpatnyPrepocetOdvodovZP))
+        If DictSumSubehNepravid Is Nothing Then DictSumSubehNepravid = New Dictionary(Of Date, Dictionary(Of String, Decimal()))
+        If dictPamRozsahPreSP Is Nothing Then dictPamRozsahPreSP = New Dictionary(Of Guid, Dictionary(Of Guid, PamRozsahSP))
 
         Dim lZamestnanecOid As Guid = in_PracPomer.Zamestnanec.Oid
         Dim lPocetDni As Integer = DajPocetKalendarnychDniVMesiaci(Mesiac, Rok)
@@ -347,7 +355,10 @@ Partial Public Class VypocetMzdy
 #End Region
 
         ' Average for compensations of the month (as SpracujOstatneOdchylky_nahrady asks for it).
-        NastavPriemerNaNahrady(in_PracPomer, DatoveFunkciePAM.DajKvartal(Mesiac), Rok, lPamMzdyVypocet)
+        ' It moves the quarter and year it is given (ByRef), so it gets copies, not the field Rok.
+        Dim lKvartalPriemeru As Integer = DatoveFunkciePAM.DajKvartal(Mesiac)
+        Dim lRokPriemeru As Integer = Rok
+        NastavPriemerNaNahrady(in_PracPomer, lKvartalPriemeru, lRokPriemeru, lPamMzdyVypocet)
 
         lPamMzdyVypocet = DoplnDoPamMzdyVypocetHodnoty(in_PracPomer, lPamMzdyVypocet)
         lPamMzdyVypocet.DovolenkaDniAktMes = lDniDovolenky
@@ -360,6 +371,37 @@ Partial Public Class VypocetMzdy
         Dim lPolozky As List(Of PamMzdyVypocetPolozky) = DictPamMzdyVypocetPolozky(in_PracPomer.Oid)
         lPamMzdyVypocet = DictPamMzdyVypocet(lZamestnanecOid)(in_PracPomer.Oid)
         lPamMzdyVypocet.HrubaMzda = lPolozky.FindAll(Function(x) x.Rok = Rok AndAlso x.Mesiac = Mesiac AndAlso x.MzdovaPolozka IsNot Nothing AndAlso x.MzdovaPolozka.HrubaMzda).Sum(Function(c) c.Ciastka)
+
+        ' The month's deviations of the employment. A supplement (a definition with a time item) whose rate
+        ' VratSadzbuPreVzpocetPriplatku knows is paid for its hours: from the minimum hourly tariff by
+        ' SpracujCasovuOdchylkuZminHodSadzby, or at the tariff-based rate in contributory and budget organisations.
+        ' Another time deviation records its hours; any other deviation is an amount (Hodnota1) under its item.
+        Dim lOdchylky As List(Of tPamOdchylky) = dc_Odchylky.Where(Function(c) c.PracPomer.Oid = in_PracPomer.Oid AndAlso c.iRok = Rok AndAlso c.iMesiac = Mesiac).ToList()
+        For Each lOdchylka As tPamOdchylky In lOdchylky
+            Dim lDefOdchylky As tDefiniciaMzdovaPolozka = lOdchylka.Odchylka
+            If lDefOdchylky Is Nothing Then Continue For
+            If lDefOdchylky.CasovaMzdovaPolozka IsNot Nothing Then
+                Dim lSadzba As Decimal = VratSadzbuPreVzpocetPriplatku(in_PracPomer, lOdchylka)
+                If lSadzba <> 0 Then
+                    Dim lHodnota As Decimal = 0
+                    If TypVlastnejOrganizacie = EnumTypOrganizacie.Prispevkova_organizacia OrElse TypVlastnejOrganizacie = EnumTypOrganizacie.Rozpoctova_organizacia OrElse PamNastaveniaGlobal.MinHodinovaTarifa = 0 Then
+                        TestVytvorenieMzdovejPolozky(lPolozky, VytvorAktualnuDefiniciuMzdovejPolozky(lDefOdchylky.CasovaMzdovaPolozka.Kod, Nothing, 0, 0), lOdchylka.Hodnota1)
+                        lHodnota = Math.Round(lOdchylka.Hodnota1 * lSadzba, 2, MidpointRounding.AwayFromZero)
+                        TestVytvorenieMzdovejPolozky(lPolozky, lDefOdchylky, lHodnota)
+                        If lDefOdchylky.HrubaMzda Then lPamMzdyVypocet.HrubaMzda += lHodnota
+                    Else
+                        ' The rate is percent / 100 x MinHodinovaTarifa (4 places), so the percent comes back exactly.
+                        Dim lPercento As Decimal = Math.Round(lSadzba * 100 / PamNastaveniaGlobal.MinHodinovaTarifa, 2, MidpointRounding.AwayFromZero)
+                        SpracujCasovuOdchylkuZminHodSadzby(lPamMzdyVypocet, lPolozky, lDefOdchylky, lHodnota, lOdchylka, lPercento)
+                    End If
+                Else
+                    SpracujOstatneOdchylky_IbaPrerusenia(in_PracPomer, lPamMzdyVypocet, lPolozky, lOdchylka.Hodnota1, lDefOdchylky.CasovaMzdovaPolozka.Kod)
+                End If
+            Else
+                TestVytvorenieMzdovejPolozky(lPolozky, lDefOdchylky, lOdchylka.Hodnota1)
+                If lDefOdchylky.HrubaMzda Then lPamMzdyVypocet.HrubaMzda += Math.Round(lOdchylka.Hodnota1, 2, MidpointRounding.AwayFromZero)
+            End If
+        Next
 
         ' Compensations of the absences, each under the item its definition names (InicializaciaPam):
         ' leave M142, ordered leave 60/80/100 % M170/M4170/M5170, Kurzarbeit M4175/M4174, weather M2_170,
