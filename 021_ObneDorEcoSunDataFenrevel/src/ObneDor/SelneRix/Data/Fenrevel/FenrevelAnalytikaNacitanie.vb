@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Data.Fenrevel
 Imports DevExpress.Xpo
 Imports ObneDor.SelneRix.Data
 
-Namespace Global.ObneDor.SelneRix.Data.Fenrevel
+Namespace Global.ObneDor.EcoSun.Data.Fenrevel
 Partial Public NotInheritable Class FenrevelAnalytikaNacitanie
     Private Shared Async Function NacitajHistorickeObjednavkyAsync(uow As UnitOfWorkSelneRix, rok As Fw.Base.AppRok, filter As FenrevelAnalytikaFilter, data As FenrevelAnalytikaData, token As Threading.CancellationToken) As Task
         ' The reconstruction date is the earlier of the filter end and the fiscal year end.

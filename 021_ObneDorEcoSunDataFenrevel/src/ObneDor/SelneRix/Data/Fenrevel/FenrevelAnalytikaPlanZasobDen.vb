@@ -1,5 +1,5 @@
 Imports ObneDor.EcoSun.Data.Fenrevel
-Namespace Global.ObneDor.SelneRix.Data.Fenrevel
+Namespace Global.ObneDor.EcoSun.Data.Fenrevel
 Public NotInheritable Class FenrevelAnalytikaPlanZasobDen
 Private Sub New()
 End Sub

@@ -1,5 +1,5 @@
 Imports ObneDor.EcoSun.Data.Fenrevel
-Namespace Global.ObneDor.SelneRix.Data.Fenrevel
+Namespace Global.ObneDor.EcoSun.Data.Fenrevel
     Public Class FenrevelAnalytikaScenar
 
         Public Property ZmenaPredajnejCeny As Decimal

@@ -4,7 +4,7 @@ Imports DevExpress.Xpo
 Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data.Fenrevel
+Namespace Global.ObneDor.EcoSun.Data.Fenrevel
 
     Partial Public Class ImportVfpFENREVEL
         Inherits ImportVfpSelnerix

@@ -5,7 +5,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.SelneRix.Data
 Imports ObneDor.SelneRix.Data.ImportVfp
 
-Namespace Global.ObneDor.SelneRix.Data.Fenrevel
+Namespace Global.ObneDor.EcoSun.Data.Fenrevel
 
     Partial Public Class ImportVfpFENREVEL
         Inherits ImportVfpSelnerix

@@ -7,7 +7,7 @@ Imports ObneDor.SelneRix.Data.Fenrevel.tDokladOPF
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data.Fenrevel
+Namespace Global.ObneDor.EcoSun.Data.Fenrevel
 
 Public Class ImportXMLWebObjClickEshop
     Inherits ImportXMLWeb

@@ -13,7 +13,7 @@ Imports WinSCP
 Imports DevExpress.Data.Filtering
 
 
-Namespace Global.ObneDor.SelneRix.Data.Fenrevel
+Namespace Global.ObneDor.EcoSun.Data.Fenrevel
 Public Class ImportXMLWebObjObrirex : Inherits ImportXMLWeb
 
     ''' <summary>

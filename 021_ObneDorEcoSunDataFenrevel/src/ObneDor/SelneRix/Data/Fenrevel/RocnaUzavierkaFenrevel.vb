@@ -9,7 +9,7 @@ Imports ObneDor.Fw.Base.ExtensionsString
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Data.Enumy
 
-Namespace Global.ObneDor.SelneRix.Data.Fenrevel
+Namespace Global.ObneDor.EcoSun.Data.Fenrevel
 Public Class RocnaUzavierkaFenrevel
     Inherits RocnaUzavierkaBase
 

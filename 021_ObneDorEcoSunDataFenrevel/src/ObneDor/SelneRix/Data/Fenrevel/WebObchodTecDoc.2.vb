@@ -11,7 +11,7 @@ Imports ObneDor.SelneRix.Dbf.Import
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data.Fenrevel
+Namespace Global.ObneDor.EcoSun.Data.Fenrevel
 Partial Public Class WebObchodTecDoc
     Inherits WebObchodBase
 

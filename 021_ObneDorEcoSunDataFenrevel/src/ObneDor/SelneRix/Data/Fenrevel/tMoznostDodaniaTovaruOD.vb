@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Data.Fenrevel
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data.Fenrevel
+Namespace Global.ObneDor.EcoSun.Data.Fenrevel
 ''' <summary>
 ''' Order delivery row built on a UnitOfWorkSun session, unlike the recap classes. Being
 ''' NonPersistent, it only holds references to a document, an order and a card, and the row itself

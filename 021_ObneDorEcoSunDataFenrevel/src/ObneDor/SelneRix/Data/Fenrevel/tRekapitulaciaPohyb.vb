@@ -3,7 +3,7 @@ Imports System.ComponentModel
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data.Fenrevel
+Namespace Global.ObneDor.EcoSun.Data.Fenrevel
 ''' <summary>
 ''' NonPersistent means XPO maps no table for this class. Instances live only in memory, and the
 ''' caller must fill their values each time a report is built.

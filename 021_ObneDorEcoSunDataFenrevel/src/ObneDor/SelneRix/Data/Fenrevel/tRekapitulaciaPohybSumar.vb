@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Data.Fenrevel
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data.Fenrevel
+Namespace Global.ObneDor.EcoSun.Data.Fenrevel
 ''' <summary>
 ''' Receipt summary row per movement code for one period. tRekapitulaciaPohybSumarPI below declares
 ''' the same members. They are separate types, so a member added to one is missing from the other

@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Data.Fenrevel
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data.Fenrevel
+Namespace Global.ObneDor.EcoSun.Data.Fenrevel
 ''' <summary>
 ''' Catalogue summary row, not saved. RowType tells normal, coefficient and summary rows apart, and
 ''' TypKoeficientu applies to the coefficient rows.
