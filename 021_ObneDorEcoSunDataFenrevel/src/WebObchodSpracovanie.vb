@@ -1,0 +1,79 @@
+' WebObchodSpracovanie: written from its callers (MostikDataFenrevelDll.IniSpustWebObchod, 002 uPanelGridWebObchod);
+' no copy of it exists in any part.
+
+''' <summary>
+''' Spracovanie webového obchodu podľa jeho typu: vyberie triedu obchodu (WebObchodBase) a spustí
+''' import objednávok alebo export, a jej priebeh posiela ďalej udalosťami.
+''' </summary>
+Public Class WebObchodSpracovanie
+
+    Public Event PriebehImp(Text As String)
+    Public Event Zaciatok(pCelkom As Integer)
+    Public Event Priebeh(pText As String, pAktualny As Integer)
+    Public Event Koniec()
+
+    Private ReadOnly _ade As AplikaciaDataEcosun
+
+    Public Sub New(pAplikaciaData As AplikaciaDataEcosun)
+        _ade = pAplikaciaData
+    End Sub
+
+    ''' <summary>Trieda spracovania pre typ obchodu; Nothing, ak typ nemá spracovanie.</summary>
+    Private Function DajWebObchod(pWebZaznam As tWebObchod) As WebObchodBase
+        Select Case pWebZaznam.Typ
+            Case tWebObchod.eTyp.Dravaren : Return New WebObchodDravaren(_ade, pWebZaznam)
+            Case tWebObchod.eTyp.Shoptet : Return New WebObchodShoptet(_ade, pWebZaznam)
+            Case tWebObchod.eTyp.Specialized : Return New WebObchodSpecialized(_ade, pWebZaznam)
+            Case tWebObchod.eTyp.TecDoc : Return New WebObchodTecDoc(_ade, pWebZaznam)
+            Case tWebObchod.eTyp.VfpShop : Return New WebObchodVFP(_ade, pWebZaznam)
+            Case Else : Return Nothing
+        End Select
+    End Function
+
+    ''' <summary>Spustí spracovanie obchodu: objednávky sa importujú, ostatné typy spracovania exportujú.</summary>
+    Public Function SpracujWebObchod(pWebZaznam As tWebObchod) As Boolean
+        Dim chyba As String = String.Empty
+        Dim obchod As WebObchodBase = DajWebObchod(pWebZaznam)
+        If obchod Is Nothing Then
+            RaiseEvent PriebehImp($"Webový obchod ""{pWebZaznam.Kod}"": typ {pWebZaznam.Typ} nemá spracovanie.")
+            Return False
+        End If
+
+        AddHandler obchod.Zaciatok, AddressOf ObchodZaciatok
+        AddHandler obchod.Priebeh, AddressOf ObchodPriebeh
+        AddHandler obchod.Koniec, AddressOf ObchodKoniec
+        Dim ok As Boolean
+        Try
+            If pWebZaznam.TypSpracovania = tWebObchod.eTypSpracovania.Objednavky Then
+                ok = obchod.SpustitImport(chyba)
+            Else
+                ok = obchod.SpustitExport(chyba)
+            End If
+        Finally
+            RemoveHandler obchod.Zaciatok, AddressOf ObchodZaciatok
+            RemoveHandler obchod.Priebeh, AddressOf ObchodPriebeh
+            RemoveHandler obchod.Koniec, AddressOf ObchodKoniec
+        End Try
+
+        If ok Then
+            RaiseEvent PriebehImp($"Webový obchod ""{pWebZaznam.Kod}"": spracovanie skončilo.")
+        Else
+            obchod.LogZapis(chyba)
+            RaiseEvent PriebehImp($"Webový obchod ""{pWebZaznam.Kod}"": {chyba}")
+        End If
+        Return ok
+    End Function
+
+    Private Sub ObchodZaciatok(pCelkom As Integer)
+        RaiseEvent Zaciatok(pCelkom)
+    End Sub
+
+    Private Sub ObchodPriebeh(pText As String, pAktualny As Integer)
+        RaiseEvent Priebeh(pText, pAktualny)
+    End Sub
+
+    Private Sub ObchodKoniec()
+        RaiseEvent Koniec()
+    End Sub
+
+End Class
