@@ -249,7 +249,7 @@ Partial Public Class ImportVfpFENREVEL
 			' A nonzero ciszber marks a Typ2 collective document. The type-code blocks below
 			' may still change TypZbernehoDokladu.
 			If vfpDokladExterny.ciszber <> 0 Then
-				oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ2
+				oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 				oExterny.CisloOP = vfpDokladExterny.ciszber.ToString
 			End If
 			oExterny.CisloExternejOBJ = vfpDokladExterny.cisobj
@@ -270,19 +270,19 @@ Partial Public Class ImportVfpFENREVEL
 				End If
 				If vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok = 0 Then
 					kod = "200-Z" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ1
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL
 
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
 					kod = "201-200" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ2
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
 					kod = "201-200" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 
 				ElseIf vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok <> 0 Then
 					kod = "200-00" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 				End If
 				typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", kod))
 				If typDokl IsNot Nothing Then
@@ -297,19 +297,19 @@ Partial Public Class ImportVfpFENREVEL
 				End If
 				If vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok = 0 Then
 					kod = "202-Z" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ1
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL
 
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
 					kod = "201-202" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ2
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
 					kod = "201-202" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 
 				ElseIf vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok <> 0 Then
 					kod = "202-00" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 				End If
 				typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", kod))
 				If typDokl IsNot Nothing Then
@@ -319,27 +319,27 @@ Partial Public Class ImportVfpFENREVEL
 			' This marker and "08EZ" map to fixed codes with no appended character.
 			If vfpDoklad.typ.Contains("18EZ") Then
 				If vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok = 0 Then
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ1
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL
 					typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", "215-Z"))
 					If typDokl IsNot Nothing Then
 						oExterny.Typ = typDokl
 					End If
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
 					typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", "201-215"))
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ2
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 					If typDokl IsNot Nothing Then
 						oExterny.Typ = typDokl
 					End If
 
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
 					typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", "201-215"))
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 					If typDokl IsNot Nothing Then
 						oExterny.Typ = typDokl
 					End If
 
 				ElseIf vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok <> 0 Then
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 					typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", "215-00"))
 					If typDokl IsNot Nothing Then
 						oExterny.Typ = typDokl
@@ -354,19 +354,19 @@ Partial Public Class ImportVfpFENREVEL
 				End If
 				If vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok = 0 Then
 					kod = "217-Z" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ1
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL
 
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
 					kod = "201-217" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ2
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
 					kod = "201-217" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 
 				ElseIf vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok <> 0 Then
 					kod = "217-00" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 				End If
 				typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", kod))
 				If typDokl IsNot Nothing Then
@@ -381,19 +381,19 @@ Partial Public Class ImportVfpFENREVEL
 				End If
 				If vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok = 0 Then
 					kod = "102-Z" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ1
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL
 
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
 					kod = "101-102" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ2
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
 					kod = "101-102" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 
 				ElseIf vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok <> 0 Then
 					kod = "102-00" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 				End If
 				typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", kod))
 				If typDokl IsNot Nothing Then
@@ -408,19 +408,19 @@ Partial Public Class ImportVfpFENREVEL
 				End If
 				If vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok = 0 Then
 					kod = "100-Z" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ1
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL
 
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
 					kod = "101-100" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ2
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
 					kod = "101-100" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 
 				ElseIf vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok <> 0 Then
 					kod = "100-00" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 				End If
 				typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", kod))
 				If typDokl IsNot Nothing Then
@@ -429,27 +429,27 @@ Partial Public Class ImportVfpFENREVEL
 			End If
 			If vfpDoklad.typ.Contains("08EZ") Then
 				If vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok = 0 Then
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ1
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL
 					typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", "115-Z"))
 					If typDokl IsNot Nothing Then
 						oExterny.Typ = typDokl
 					End If
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ2
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 					typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", "101-115"))
 					If typDokl IsNot Nothing Then
 						oExterny.Typ = typDokl
 					End If
 
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 					typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", "101-115"))
 					If typDokl IsNot Nothing Then
 						oExterny.Typ = typDokl
 					End If
 
 				ElseIf vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok <> 0 Then
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 					typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", "115-00"))
 					If typDokl IsNot Nothing Then
 						oExterny.Typ = typDokl
@@ -465,19 +465,19 @@ Partial Public Class ImportVfpFENREVEL
 				End If
 				If vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok = 0 Then
 					kod = "117-Z" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ1
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL
 
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
 					kod = "101-117" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Typ2
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 
 				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
 					kod = "101-117" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 
 				ElseIf vfpDoklad.cisdok1 <> 0 And vfpDoklad.cisdok <> 0 Then
 					kod = "117-00" & typoveCislo
-					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Neplati
+					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 				End If
 				typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", kod))
 				If typDokl IsNot Nothing Then

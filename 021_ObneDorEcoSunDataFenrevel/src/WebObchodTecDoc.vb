@@ -198,7 +198,7 @@ Partial Public Class WebObchodTecDoc
             If sklad Is Nothing Then sklad = (From s In New XPQuery(Of tSklad)(uowObj) Order By s.Cislo).FirstOrDefault
         End If
 
-        For Each pv In o.order_detail.order_items
+        For Each pv As order_item In o.order_detail.order_items
             Dim cenaDph As Decimal = pv.unit_price_DPH.ToDecimal
             Dim cenaBezDph As Decimal = pv.unit_price_wo_DPH.ToDecimal
             Dim cenaBezDphProcAv As Decimal = pv.unit_price_wo_DPH_wo_advance.ToDecimal
