@@ -133,7 +133,7 @@ Public NotInheritable Class FenrevelAnalytikaEfektivnostZasob
                                  ByVal pohlad As FenrevelAnalytikaPohlad) As FenrevelAnalytikaVysledok
 
       If Not data.EfektivnostZasobNacitane Then Throw New ArgumentException("Načítajte aj historické priemerné zásoby.")
-      If filter.Zdroj <> FenrevelAnalytikaZdroj.PredajFenrevel Then Throw New ArgumentException("Efektívnosť používa predaj FENREVEL a fyzický sklad.")
+      If filter.Zdroj <> FenrevelAnalytikaZdroj.Predaj Then Throw New ArgumentException("Efektívnosť používa predaj FENREVEL a fyzický sklad.")
 
       ' Turnover compares against the whole stock of a product and warehouse. Filters that narrow
       ' sales to a partner, centre, contract or document are rejected, while product and warehouse

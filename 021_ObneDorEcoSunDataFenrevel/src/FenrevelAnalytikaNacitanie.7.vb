@@ -38,7 +38,7 @@ Partial Public NotInheritable Class FenrevelAnalytikaNacitanie
                         .Kluc = uow.AplikaciaData.ROT.AppRok.Rok & "|" & ReadGuid(OrderRecord, "Oid").ToString(),
                         .Datum = CDate(OrderRecord("Datum")),
                         .Cislo = ReadString(OrderRecord, "CisloOBJ"),
-                        .Zdroj = If(DocumentType Is GetType(OrderDocument), FenrevelAnalytikaZdroj.OD, FenrevelAnalytikaZdroj.OV),
+                        .Zdroj = If(DocumentType Is GetType(OrderDocument), FenrevelAnalytikaZdroj.ObjednavkyPrijate, FenrevelAnalytikaZdroj.ObjednavkyVystavene),
                         .TypDokladu = DocumentType.Name
                     }
                     OrderNumbers(ReadGuid(OrderRecord, "Oid")) = uow.AplikaciaData.ROT.AppRok.Rok & " / " & ReadString(OrderRecord, "CisloOBJ")
@@ -97,7 +97,7 @@ Partial Public NotInheritable Class FenrevelAnalytikaNacitanie
                             .FA = ReadBool(InvoiceRecord, "FA"),
                             .DL = ReadBool(InvoiceRecord, "DL"),
                             .Cislo = ReadString(InvoiceRecord, "Cislo"),
-                            .Zdroj = If(CurrentType Is GetType(tDokladVE), FenrevelAnalytikaZdroj.VE, FenrevelAnalytikaZdroj.PE),
+                            .Zdroj = If(CurrentType Is GetType(tDokladVE), FenrevelAnalytikaZdroj.Predaj, FenrevelAnalytikaZdroj.Nakup),
                             .TypDokladu = CurrentType.Name
                         }
                         ' The description is built as Rok, then " / ", then the FA and DL markers,

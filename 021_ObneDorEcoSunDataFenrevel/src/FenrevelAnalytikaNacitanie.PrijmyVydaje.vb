@@ -14,7 +14,7 @@ Partial Public NotInheritable Class FenrevelAnalytikaNacitanie
 
     Private Shared Async Function NacitajFakturaciuDlAsync(uow As UnitOfWorkEcoSun, rok As String, data As FenrevelAnalytikaData, token As CancellationToken) As Task
 
-        Dim polozkyRok As List(Of FenrevelAnalytikaPolozka) = data.Polozky.Where(Function(p) p.Rok = rok).ToList()
+        Dim polozkyRok As List(Of FenrevelAnalytikaPolozka) = data.Polozky.Where(Function(p) p.Doklad.Rok = rok).ToList()
 
         ' Combines each document's collective invoice oid with each item's collective document
         ' oid. Empty oids are dropped, and duplicates are removed so each document is queried

@@ -69,7 +69,7 @@ End Function
 ''' True only if every entry is a "Zmena" whose non-empty lines all read "name: value", naming a
 ''' member of the type that is not excluded. An empty list gives True.
 ''' </summary>
-Private Shared Function JeCitatenyAudit(uow As UnitOfWorkEcoSun, typ As Type, zmeny As List(Of AuditObjednavky), zakazane() As String) As Boolean
+Private Shared Function JeCitatenyAudit(uow As UnitOfWorkEcoSun, typ As Type, zmeny As List(Of AuditObjednavky), ParamArray zakazane() As String) As Boolean
 Dim polia As New HashSet(Of String)(uow.GetClassInfo(typ).Members.Cast(Of Metadata.XPMemberInfo).SelectMany(Function(m) New String() {m.Name, If(String.IsNullOrWhiteSpace(m.DisplayName), m.Name, m.DisplayName)}))
 Dim vyluka As New HashSet(Of String)(zakazane.SelectMany(Function(z) NazvyPolia(uow, typ, z)))
 For Each z In zmeny

@@ -128,7 +128,7 @@ Public NotInheritable Class FenrevelAnalytikaObchod
         Dim vstupneKluce = FenrevelAnalytikaVypocty.Vyber(data, f)
         ' Delivered DL items of FENREVEL sales up to the cut-off, keyed by the order item they are
         ' linked to.
-        Dim dodaneDL = data.Polozky.Where(Function(x) x.Doklad.Zdroj = FenrevelAnalytikaZdroj.PredajFENREVEL AndAlso x.Doklad.DL AndAlso
+        Dim dodaneDL = data.Polozky.Where(Function(x) x.Doklad.Zdroj = FenrevelAnalytikaZdroj.Predaj AndAlso x.Doklad.DL AndAlso
                                                       x.Doklad.Datum <= data.ObchodKuDnu).
                                     ToLookup(Function(x) x.PolozkaOPFOid)
         ' Items of every document by key, used only to attach follow-up document items to the
@@ -298,7 +298,7 @@ Public NotInheritable Class FenrevelAnalytikaObchod
     End Function
 
     Private Shared Function Dodane(ByVal data As FenrevelAnalytikaData, ByVal f As FenrevelAnalytikaFilter) As FenrevelAnalytikaVysledok
-        If f.Zdroj <> FenrevelAnalytikaZdroj.PredajFENREVEL Then
+        If f.Zdroj <> FenrevelAnalytikaZdroj.Predaj Then
             Throw New ArgumentException("Dodané a nefakturované položky vyžadujú predaj FENREVEL.")
         End If
 
@@ -313,7 +313,7 @@ Public NotInheritable Class FenrevelAnalytikaObchod
         ' Collects year|invoice-item keys referenced by more than one DL item. It scans every
         ' FENREVEL sale DL item, not only the filtered ones, so sharing is still detected when the
         ' other DL item falls outside the filter.
-        Dim zbernaFa = New HashSet(Of String)(data.Polozky.Where(Function(p) p.Doklad.Zdroj = FenrevelAnalytikaZdroj.PredajFENREVEL AndAlso
+        Dim zbernaFa = New HashSet(Of String)(data.Polozky.Where(Function(p) p.Doklad.Zdroj = FenrevelAnalytikaZdroj.Predaj AndAlso
                                                                             p.Doklad.DL AndAlso p.ZbernaPolozkaOid <> Nothing).
                                                            GroupBy(Function(p) p.Doklad.Rok & "|" & p.ZbernaPolozkaOid.ToString()).
                                                            Where(Function(g) g.Count() > 1).[Select](Function(g) g.Key))

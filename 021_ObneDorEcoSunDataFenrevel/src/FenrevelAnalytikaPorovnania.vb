@@ -80,13 +80,13 @@ Public NotInheritable Class FenrevelAnalytikaPorovnania
    Public Shared Function SezonneRebricky(data As FenrevelAnalytikaData, filter As FenrevelAnalytikaFilter) As FenrevelAnalytikaVysledok
       Dim vysledok As New FenrevelAnalytikaVysledok With {.Nazov = "Sezónne rebríčky produktov"}
       vysledok.Tabulka.Columns.Add("_Kluc", GetType(String))
-      For Each text In {"Skupina", "Mesiac", "MJ"}
+      For Each text As String In {"Skupina", "Mesiac", "MJ"}
          vysledok.Tabulka.Columns.Add(text, GetType(String))
       Next
-      For Each text In {"Poradie", "Úplné mesiace", "Doklady"}
+      For Each text As String In {"Poradie", "Úplné mesiace", "Doklady"}
          vysledok.Tabulka.Columns.Add(text, GetType(Int32))
       Next
-      For Each text In {"Ekvivalent mesiacov", "Hodnota", "Marža", "Priemerná mesačná hodnota", "Priemerná mesačná marža", "Priemerné mesačné množstvo"}
+      For Each text As String In {"Ekvivalent mesiacov", "Hodnota", "Marža", "Priemerná mesačná hodnota", "Priemerná mesačná marža", "Priemerné mesačné množstvo"}
          vysledok.Tabulka.Columns.Add(text, GetType(Decimal))
       Next
       Dim mesiace = New Dictionary(Of Integer, Tuple(Of Decimal, Integer))

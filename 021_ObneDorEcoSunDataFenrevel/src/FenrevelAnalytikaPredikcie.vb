@@ -126,7 +126,7 @@ Public NotInheritable Class FenrevelAnalytikaPredikcie
             Dim p As List(Of FenrevelAnalytikaPolozka) = vybrane.Where(Function(x) x.Doklad.Datum >= kaz AndAlso x.Doklad.Datum < do_).ToList()
             ' For Prodej, only FA documents count, taken as distinct keys. Other sources count
             ' every distinct document.
-            hHod.Add(p.Sum(Function(x) x.Hodnota)) : hNak.Add(p.Sum(Function(x) x.Naklady)) : hDok.Add(CDec(p.Where(Function(x) filter.Zdroj <> FenrevelAnalytikaZdroj.Prodej OrElse x.Doklad.FA).Select(Function(x) x.Doklad.Kluc).Distinct().Count())) : hMj.Add(p.Sum(Function(x) x.Mnozstvo))
+            hHod.Add(p.Sum(Function(x) x.Hodnota)) : hNak.Add(p.Sum(Function(x) x.Naklady)) : hDok.Add(CDec(p.Where(Function(x) filter.Zdroj <> FenrevelAnalytikaZdroj.Predaj OrElse x.Doklad.FA).Select(Function(x) x.Doklad.Kluc).Distinct().Count())) : hMj.Add(p.Sum(Function(x) x.Mnozstvo))
             Dim fa As String = kaz.ToString("yyyy-MM-dd")
             v.Tabulka.Rows.Add(fa, kaz.ToString("MM.yyyy"), kaz, "Skutočnosť", hHod.Last(), hNak.Last(), If(_UctovnePU, hHod.Last() - hNak.Last(), CObj(DBNull.Value)), hDok.Last(), If(_JednotneMJ.Count = 1, hMj.Last(), CObj(DBNull.Value)), DBNull.Value, DBNull.Value)
             v.Detaily(fa) = p
@@ -168,7 +168,7 @@ Public NotInheritable Class FenrevelAnalytikaPredikcie
 
     Public Shared Function Scenar(data As FenrevelAnalytikaData, filter As FenrevelAnalytikaFilter, parametre As FenrevelAnalytikaScenar) As FenrevelAnalytikaVysledok
         parametre.Over()
-        If filter.Zdroj <> FenrevelAnalytikaZdroj.Prodej Then Throw New ArgumentException("Cenový scenár používa predaj FENREVEL.")
+        If filter.Zdroj <> FenrevelAnalytikaZdroj.Predaj Then Throw New ArgumentException("Cenový scenár používa predaj FENREVEL.")
         Dim v As New FenrevelAnalytikaVysledok With {.Nazov = "Cenový scenár", .GrafArgument = "Obdobie"}
         v.Tabulka.Columns.Add("_Kluc", GetType(String))
         v.Tabulka.Columns.Add("Skupina", GetType(String))

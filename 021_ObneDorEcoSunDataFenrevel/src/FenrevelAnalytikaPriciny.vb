@@ -89,7 +89,7 @@ Public NotInheritable Class FenrevelAnalytikaPriciny
     End Function
 
     Public Shared Function Vytvor(data As FenrevelAnalytikaData, f As FenrevelAnalytikaFilter, pohlad As FenrevelAnalytikaPohlad) As FenrevelAnalytikaVysledok
-        If f.Zdroj <> FenrevelAnalytikaZdroj.Faktura AndAlso f.Zdroj <> FenrevelAnalytikaZdroj.Shop Then
+        If f.Zdroj <> FenrevelAnalytikaZdroj.Predaj AndAlso f.Zdroj <> FenrevelAnalytikaZdroj.Shop Then
             Throw New ArgumentException("Rozklad tržieb a obchodnej marže používa predaj FENREVEL alebo SHOP.")
         End If
         FenrevelAnalytikaPorovnania.OverPokrytie(data, f)

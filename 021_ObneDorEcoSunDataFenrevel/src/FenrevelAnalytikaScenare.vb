@@ -54,7 +54,7 @@ Public NotInheritable Class FenrevelAnalytikaScenare
     End Sub
 
     Public Shared Function Vytvor(data As FenrevelAnalytikaData, filter As FenrevelAnalytikaFilter, cache As IDictionary(Of String, ParametreProduktu)) As FenrevelAnalytikaVysledok
-        If filter.Zdroj <> FenrevelAnalytikaZdroj.PredajFENREVEL Then Throw New ArgumentException("Produktový cenový scenár používa predaj FENREVEL.")
+        If filter.Zdroj <> FenrevelAnalytikaZdroj.Predaj Then Throw New ArgumentException("Produktový cenový scenár používa predaj FENREVEL.")
         Dim r As New FenrevelAnalytikaVysledok With {.Nazov = "Individuálne scenáre produktov"}
         For Each x As String In {"_Kluc", "Skupina", "MJ"}
             r.Tabulka.Columns.Add(x, GetType(String))

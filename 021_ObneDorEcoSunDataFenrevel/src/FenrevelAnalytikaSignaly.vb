@@ -58,7 +58,7 @@ Public NotInheritable Class FenrevelAnalytikaSignaly
                         ' other sources keep only positive quantities, with FA documents only
                         ' for Obchodny.
                         Dim vybrany_mesiac =
-                        poMesiaci(mesiac).Where(Function(p) uctovnictvo OrElse p.Mnozstvo > 0 AndAlso (filter.Zdroj <> FenrevelAnalytikaZdroj.Obchodny OrElse p.Doklad.FA)).ToList()
+                        poMesiaci(mesiac).Where(Function(p) uctovnictvo OrElse p.Mnozstvo > 0 AndAlso (filter.Zdroj <> FenrevelAnalytikaZdroj.Predaj OrElse p.Doklad.FA)).ToList()
 
                         ' An accounting month with no entries is still stored, as a zero sum.
                         If uctovnictvo OrElse vybrany_mesiac.Sum(Function(p) p.Mnozstvo) > 0 Then

@@ -11,7 +11,7 @@ Partial Public NotInheritable Class FenrevelAnalytikaNacitanie
         ' The lower bound is the filter start but the upper bound is the year end, not rokDo.
         ' Items dated after rokDo in the same year are still rebuilt. ToDictionary throws if an
         ' Oid repeats.
-        Dim poloziky As Dictionary(Of Guid, FenrevelAnalytikaPolozka) = data.Polozky.Where(Function(p) p.Datum.Date >= filter.DatumOd.Date AndAlso p.Datum.Date <= rok.RokuKoniec.Date).ToDictionary(Function(p) p.Oid)
+        Dim poloziky As Dictionary(Of Guid, FenrevelAnalytikaPolozka) = data.Polozky.Where(Function(p) p.Doklad.Datum.Date >= filter.DatumOd.Date AndAlso p.Doklad.Datum.Date <= rok.RokuKoniec.Date).ToDictionary(Function(p) p.Oid)
         Dim polozkyOid() As Guid = poloziky.Keys.ToArray
         ' Item and header audits are fetched together because both are rolled back from the same
         ' map.
@@ -253,7 +253,7 @@ Partial Public NotInheritable Class FenrevelAnalytikaNacitanie
                     Dim zmeny As List(Of AuditObjednavky) = ZmenyPreObjekt(logObj, oid)
                     ' The lookup yields an empty sequence for items without deliveries. Only
                     ' deliveries recorded against the item's current card are kept.
-                    Dim dodaniaPol As List(Of Tuple(Of Guid, Guid, Guid, Date, Decimal)) = dodaniaPodlaDokladu(oid).Where(Function(d) d.Item2 = polozka.SkladKartaOid).ToList
+                    Dim dodaniaPol As List(Of Tuple(Of Guid, Guid, Guid, Date, Decimal)) = dodaniaPodlaDokladu(oid).Where(Function(d) d.Item2 = polozka.KartaOid).ToList
 
                     Dim historia As New FenrevelAnalytikaHistorickeVybavenie With {.Polozka = polozka, .Datum = rokDo}
 

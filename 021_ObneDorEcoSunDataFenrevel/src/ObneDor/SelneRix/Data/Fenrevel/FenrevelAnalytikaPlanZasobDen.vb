@@ -82,7 +82,7 @@ If Not r.IsNull("Odhad odbytu") Then
 Dim prvyHist = New Date(filter.DatumOd.Year, filter.DatumOd.Month, 1)
 If filter.DatumOd.Day <> 1 Then prvyHist = prvyHist.AddMonths(1)
 Dim poslHist = New Date(filter.DatumDo.Year, filter.DatumDo.Month, 1)
-Dim mesDopyt = pol.Where(Function(p) p.Doklad.Zdroj = FenrevelAnalytikaZdroj.SkutocnyOdbyt AndAlso p.Doklad.DL).ToLookup(Function(p) New Date(p.Doklad.Datum.Year, p.Doklad.Datum.Month, 1))
+Dim mesDopyt = pol.Where(Function(p) p.Doklad.Zdroj = FenrevelAnalytikaZdroj.Predaj AndAlso p.Doklad.DL).ToLookup(Function(p) New Date(p.Doklad.Datum.Year, p.Doklad.Datum.Month, 1))
 Dim hist = New List(Of Decimal)()
 Dim m = prvyHist
 ' History starts at the first whole month from DatumOd. It stops before the month that contains
