@@ -469,7 +469,7 @@ Public Class CalririoService
         ' Cash on delivery stays 0 unless the payment form is Dobierka. Payments on linked
         ' orders flagged PF are subtracted in the document's currency. Example: Celkom 120
         ' with 20 paid in advance gives a COD of 100.
-        If document.FormaUhrady = eFormaUhrady.Dobierka Then
+        If document.FormaUhrady = eFormaUhrady.DOB Then
             dobierka.Value = CType(roundTo2(If(CType(document, tDokladFenrevelShop).CudziaMena, document.CmCelkom, document.Celkom)), Double?)
             If DirectCast(document, tDokladFS).Objednavky.Count > 0 Then
                 Dim uhradaZaloh, cmUhradaZaloh As Decimal

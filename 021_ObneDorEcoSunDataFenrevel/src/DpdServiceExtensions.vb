@@ -33,55 +33,55 @@ Public Module DpdServiceExtensions
         Select Case messageType
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.Consolidation
-                Return eDpdStavDoruceniaBalika.Spracovanie
+                Return eDpdStavDoruceniaBalika.Consolidation
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.Inbound
-                Return eDpdStavDoruceniaBalika.Prijate
+                Return eDpdStavDoruceniaBalika.Inbound
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.OutForDelivery
-                Return eDpdStavDoruceniaBalika.Doručované
+                Return eDpdStavDoruceniaBalika.OutForDelivery
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.DriversReturn
-                Return eDpdStavDoruceniaBalika.SpätZoZásielky
+                Return eDpdStavDoruceniaBalika.DriversReturn
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.PickUp
-                Return eDpdStavDoruceniaBalika.VyzdvihnutePredajcom
+                Return eDpdStavDoruceniaBalika.PickUp
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.SystemReturn
-                Return eDpdStavDoruceniaBalika.SpätnéDoručenieSystémom
+                Return eDpdStavDoruceniaBalika.SystemReturn
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.Warehouse
-                Return eDpdStavDoruceniaBalika.Skladnené
+                Return eDpdStavDoruceniaBalika.Warehouse
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.InboundException
-                Return eDpdStavDoruceniaBalika.ProblémPriPrijatí
+                Return eDpdStavDoruceniaBalika.InboundException
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.HubScan
-                Return eDpdStavDoruceniaBalika.PoverenieAkceptoval
+                Return eDpdStavDoruceniaBalika.HubScan
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.CustomsClearanceProcess
-                Return eDpdStavDoruceniaBalika.ColniKontrola
+                Return eDpdStavDoruceniaBalika.CustomsClearanceProcess
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.Delivered
-                Return eDpdStavDoruceniaBalika.Doručené
+                Return eDpdStavDoruceniaBalika.Delivered
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.DeliveryAttemptNotSuccessful
-                Return eDpdStavDoruceniaBalika.NeúspešnéDoručovanie
+                Return eDpdStavDoruceniaBalika.DeliveryAttemptNotSuccessful
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.DriversPickUp
-                Return eDpdStavDoruceniaBalika.VyzdvihnutéKuriérom
+                Return eDpdStavDoruceniaBalika.DriversPickUp
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.ExportImportCleared
-                Return eDpdStavDoruceniaBalika.ColnáDeklarácia
+                Return eDpdStavDoruceniaBalika.ExportImportCleared
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.AdditionalInformation
-                Return eDpdStavDoruceniaBalika.DoplnenieInformácii
+                Return eDpdStavDoruceniaBalika.AdditionalInformation
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.Loading
-                Return eDpdStavDoruceniaBalika.Nakladanie
+                Return eDpdStavDoruceniaBalika.Loading
 
             Case ObneDor.EcoSun.Data.Fenrevel.MessageType.DeliveredToPickupPoint
-                Return eDpdStavDoruceniaBalika.Odložené
+                Return eDpdStavDoruceniaBalika.DeliveredToPickupPoint
 
             Case Else
                 Return eDpdStavDoruceniaBalika.Neznamy
@@ -113,7 +113,7 @@ Public Module DpdServiceExtensions
                                     Dim stav_dorucenia_balika = DajStavDoruceniaBalika(message.MessageType)
                                     oDokladFS.DpdStavDoruceniaBalika = stav_dorucenia_balika
                                     myLogger.ReportInfo($"Na faktúre {oDokladFS.CisloFa}, balík {cislo_balika} nastavený stav {CInt(stav_dorucenia_balika)}.")
-                                    If stav_dorucenia_balika = eDpdStavDoruceniaBalika.Doručené Then
+                                    If stav_dorucenia_balika = eDpdStavDoruceniaBalika.Delivered Then
                                         If ZmenStavObjednavkyNaVybavena(oDokladFS, cislo_balika) Then
                                             oDokladyVE.Add(oDokladFS)
                                             myLogger.ReportInfo($"Faktúra {oDokladFS.CisloFa}, balík {cislo_balika} pripravená na odoslanie mailom.")

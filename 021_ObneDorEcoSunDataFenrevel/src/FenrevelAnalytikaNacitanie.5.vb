@@ -12,7 +12,7 @@ Partial Public NotInheritable Class FenrevelAnalytikaNacitanie
         ' excluded.
         Dim criteria As CriteriaOperator = CriteriaOperator.Parse(
         "Datum >= ? And Datum < ? And ObdobieMesiac >= 1 And ObdobieMesiac <= 12 And (Ucet.Typ = ? Or Ucet.Typ = ?)",
-        filter.DatumOd.Date, filter.DatumDo.Date.AddDays(1), eTypUctu.Naklady, eTypUctu.Vynosy)
+        filter.DatumOd.Date, filter.DatumDo.Date.AddDays(1), eTypUctu.Nákladový, eTypUctu.Výnosový)
 
         Dim dennikPodkladId As New Dictionary(Of Guid, FenrevelAnalytikaDoklad)
 
@@ -70,8 +70,8 @@ Partial Public NotInheritable Class FenrevelAnalytikaNacitanie
                 Dim sumaUctu As Decimal = FenrevelAnalytikaUctovnictvo.DajSumu(typUctu, DecimalPole(rekord, "MaDat"), DecimalPole(rekord, "Dal"))
                 ' Only one of cost or revenue is nonzero per item, so a cost of 100 gives a
                 ' margin of -100.
-                Dim hodnotaNaklad As Decimal = If(typUctu = eTypUctu.Naklady, sumaUctu, Decimal.Zero)
-                Dim hodnotaVynos As Decimal = If(typUctu = eTypUctu.Vynosy, sumaUctu, Decimal.Zero)
+                Dim hodnotaNaklad As Decimal = If(typUctu = eTypUctu.Nákladový, sumaUctu, Decimal.Zero)
+                Dim hodnotaVynos As Decimal = If(typUctu = eTypUctu.Výnosový, sumaUctu, Decimal.Zero)
 
                 data.Polozky.Add(New FenrevelAnalytikaPolozka With {
                     .ZakazkaOid = ReadGuid(rekord, "Zakazka.Oid"),

@@ -16,9 +16,9 @@ Public NotInheritable Class FenrevelAnalytikaUctovnictvo
     ''' </summary>
     Public Shared Function DajSumu(ByVal typ As eTypUctu, ByVal maDat As Decimal, ByVal dal As Decimal) As Decimal
         Select Case typ
-            Case eTypUctu.Nakladovy
+            Case eTypUctu.Nákladový
                 Return maDat - dal
-            Case eTypUctu.Vynosovy
+            Case eTypUctu.Výnosový
                 Return dal - maDat
             Case Else
                 Throw New ArgumentException("Účtovný výsledok používa iba nákladové a výnosové účty.")

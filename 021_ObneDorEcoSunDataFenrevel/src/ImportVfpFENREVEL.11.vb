@@ -241,13 +241,13 @@ Partial Public Class ImportVfpFENREVEL
                 Dim lDphSadzba As VatRate = CType(ZoznamDphPoloziek(0), tDphBase).DphSadzba
 
                 If lDphSadzba Is Nothing Then
-                    lDphSadzba = VatRate.DajPlatnuSadzbu(VatType.Standard, DokladNet.DatumDanPln, uow)
+                    lDphSadzba = VatRate.DajPlatnuSadzbu(VatType.Základná, DokladNet.DatumDanPln, uow)
                 Else
-                    If lDphSadzba.TypDph = VatType.Nulova Then
-                        If rDphZnizena <> 0 Then lDphSadzba = VatRate.DajPlatnuSadzbu(VatType.Znizena, DokladNet.DatumDanPln, uow) ' pridane kvoli FA1 v2021r, bola so sadzbou 20%, a mala infodph z_p3
+                    If lDphSadzba.TypDph = VatType.Nulová Then
+                        If rDphZnizena <> 0 Then lDphSadzba = VatRate.DajPlatnuSadzbu(VatType.Znížená, DokladNet.DatumDanPln, uow) ' pridane kvoli FA1 v2021r, bola so sadzbou 20%, a mala infodph z_p3
                         ' Checked after the reduced rate, so the standard rate wins when both VAT
                         ' differences are nonzero.
-                        If rDphZakladna <> 0 Then lDphSadzba = VatRate.DajPlatnuSadzbu(VatType.Standard, DokladNet.DatumDanPln, uow)
+                        If rDphZakladna <> 0 Then lDphSadzba = VatRate.DajPlatnuSadzbu(VatType.Základná, DokladNet.DatumDanPln, uow)
                     End If
 
                 End If
@@ -335,8 +335,8 @@ Partial Public Class ImportVfpFENREVEL
             Dim lEcoPrihDok As tDokladPE = DokladNet
 
             If lFoxPrihDok.krat_rucne Then
-                KorekciaManualKratenia(lPol, lFoxPrihDok, VatType.Standard, lFoxPrihDok.krat_dphv)
-                KorekciaManualKratenia(lPol, lFoxPrihDok, VatType.Znizena, lFoxPrihDok.krat_dphm)
+                KorekciaManualKratenia(lPol, lFoxPrihDok, VatType.Základná, lFoxPrihDok.krat_dphv)
+                KorekciaManualKratenia(lPol, lFoxPrihDok, VatType.Znížená, lFoxPrihDok.krat_dphm)
             Else
                 If lFoxPrihDok.krat_je Then
                     ' Only items with nonzero reported VAT are reduced.
@@ -396,7 +396,7 @@ Partial Public Class ImportVfpFENREVEL
         If lVfpDoklad.suma_jcdm <> 0 Then ZapisPolozkuJCD25(uow, lVfpDoklad, DokladNet, mala_dan, lVfpDoklad.suma_jcdm)
         If lVfpDoklad.suma_j24m <> 0 Then ZapisPolozkuJCD25(uow, lVfpDoklad, DokladNet, mala_d24, lVfpDoklad.suma_j24m)
         If lVfpDoklad.suma_j25m <> 0 Then ZapisPolozkuJCD25(uow, lVfpDoklad, DokladNet, mala_d25, lVfpDoklad.suma_j25m)
-        If lVfpDoklad.suma_jcd0 <> 0 Then ZapisPolozkuJCD(uow, lVfpDoklad, DokladNet, VatType.Nulova, lVfpDoklad.suma_jcd0)
+        If lVfpDoklad.suma_jcd0 <> 0 Then ZapisPolozkuJCD(uow, lVfpDoklad, DokladNet, VatType.Nulová, lVfpDoklad.suma_jcd0)
 
     End Sub
 
@@ -436,11 +436,11 @@ Partial Public Class ImportVfpFENREVEL
 
         ' Replaces the valid rate with the configured percent when they differ and that rate
         ' exists.
-        If lDphSadz.TypDph = VatType.Standard And lDphSadz.Percento <> uow.AplikaciaDataEcoSun.ZakladnaSadzbaDPH() Then
+        If lDphSadz.TypDph = VatType.Základná And lDphSadz.Percento <> uow.AplikaciaDataEcoSun.ZakladnaSadzbaDPH() Then
             Dim lDphSadzb As VatRate = uow.FindObject(Of VatRate)(CriteriaOperator.Parse(String.Format("{0}=? ", NameOf(VatRate.Percento)), uow.AplikaciaDataEcoSun.ZakladnaSadzbaDPH))
             If lDphSadzb IsNot Nothing Then lDphSadz = lDphSadzb
         End If
-        If lDphSadz.TypDph = VatType.Znizena And lDphSadz.Percento <> uow.AplikaciaDataEcoSun.ZnizenaSadzbaDPH() Then
+        If lDphSadz.TypDph = VatType.Znížená And lDphSadz.Percento <> uow.AplikaciaDataEcoSun.ZnizenaSadzbaDPH() Then
             Dim lDphSadzb As VatRate = uow.FindObject(Of VatRate)(CriteriaOperator.Parse(String.Format("{0}=? ", NameOf(VatRate.Percento)), uow.AplikaciaDataEcoSun.ZnizenaSadzbaDPH))
             If lDphSadzb IsNot Nothing Then lDphSadz = lDphSadzb
         End If

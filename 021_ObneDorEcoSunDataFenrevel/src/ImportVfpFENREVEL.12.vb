@@ -101,15 +101,15 @@ Partial Public Class ImportVfpFENREVEL
                 If lPolFS.DphSadzba IsNot Nothing Then
                     Select Case akepolozky
                         Case 1
-                            If lPolFS.DphSadzba.TypDph = VatType.ZakladnaSadzba Then
+                            If lPolFS.DphSadzba.TypDph = VatType.Základná Then
                                 lDphSadzba = lPolFS.DphSadzba
                             End If
                         Case 2
-                            If lPolFS.DphSadzba.TypDph = VatType.ZnizenaSadzba Then
+                            If lPolFS.DphSadzba.TypDph = VatType.Znížená Then
                                 lDphSadzba = lPolFS.DphSadzba
                             End If
                         Case 3
-                            If lPolFS.DphSadzba.TypDph = VatType.NulovaSadzba Then
+                            If lPolFS.DphSadzba.TypDph = VatType.Nulová Then
                                 lDphSadzba = lPolFS.DphSadzba
                             End If
                     End Select

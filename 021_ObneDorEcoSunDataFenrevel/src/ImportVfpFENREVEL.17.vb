@@ -98,7 +98,7 @@ Partial Public Class ImportVfpFENREVEL
       If Telefon Is Nothing Then
         Telefon = New tKomunikacneCislo(uow)
         Telefon.Organizacia = OrganizaciaObj
-        Telefon.TypCisla = uow.FindObject(Of tTypCisla)(CriteriaOperator.Parse("TypID=?", eTypCisla.Telefon))
+        Telefon.TypCisla = uow.FindObject(Of tTypCisla)(CriteriaOperator.Parse("TypID=?", eTypCisla.Telefón))
         Telefon.Cislo = daj.telefon_z
         OrganizaciaObj.KomunikacnyZoznam.Add(Telefon)
         ' The first number added becomes the main phone.

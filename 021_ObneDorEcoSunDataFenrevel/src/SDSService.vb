@@ -265,7 +265,7 @@ Public Class SdsService
             }
         ' Cash on delivery is added only for Dobierka, with the same amount and currency as the
         ' summary.
-        If document.FormaUhrady = eFormaUhrady.Dobierka Then
+        If document.FormaUhrady = eFormaUhrady.DOB Then
             masterOrder.Services =
                 New ServicesData() With {
                     .Cod = New CodData() With {

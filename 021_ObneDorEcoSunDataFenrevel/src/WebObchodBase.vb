@@ -79,4 +79,19 @@ Public MustInherit Class WebObchodBase
         Return ValidaciaImport(pChyba)
     End Function
 
+    ''' <summary>
+    ''' Presunie spracovaný súbor objednávok do podadresára komunikačného adresára obchodu: WEB_ZALOHA (spracovaný dobre)
+    ''' alebo ZLE (ako WebObchodQuatavia); ak tam súbor s tým menom už je, pred príponu pridá čas. Vráti novú cestu.
+    ''' </summary>
+    Protected Overridable Function ImportObjednavkyPrelozSubor(pSubor As FileInfo, pBolOK As Boolean) As String
+        Dim cesta As String = Path.Combine(If(WebZaznam.KomunikacnyAdresar, String.Empty), If(pBolOK, "WEB_ZALOHA", "ZLE"))
+        Directory.CreateDirectory(cesta)
+        Dim ret As New FileInfo(Path.Combine(cesta, pSubor.Name))
+        If ret.Exists Then
+            ret = New FileInfo(Path.Combine(cesta, $"{Path.GetFileNameWithoutExtension(pSubor.Name)}_{Now.ToString("dd.MM.yyyy_HH-mm-ss")}{pSubor.Extension}"))
+        End If
+        pSubor.MoveTo(ret.FullName)
+        Return ret.FullName
+    End Function
+
 End Class

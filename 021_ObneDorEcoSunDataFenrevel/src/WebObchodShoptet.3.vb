@@ -62,12 +62,12 @@ Partial Public Class WebObchodShoptet
             Else
                 ' Cards of catalogue items that are not variants are merged into one entry per
                 ' catalogue item.
-                Dim cartsNoVariants = (From tk In kartySklady Where tk.Katalog.VariantTyp <> ObneDor.Fw.Data.eVariantTyp.Varianta Group tk By tk.Katalog Into grouped = Group Select grouped.ToList()).ToList
+                Dim cartsNoVariants = (From tk In kartySklady Where tk.Katalog.VariantTyp <> tKatalog.eVariantTyp.Varianta Group tk By tk.Katalog Into grouped = Group Select grouped.ToList()).ToList
                 listKarty.AddRange(cartsNoVariants)
 
                 ' Each variant card adds one entry that holds its parent card, not the variant
                 ' itself.
-                Dim cartsVariants = (From tk In kartySklady Where tk.Katalog.VariantTyp = ObneDor.Fw.Data.eVariantTyp.Varianta AndAlso tk.VariantRodic IsNot Nothing Select New List(Of tKarta)({tk.VariantRodic})).ToList
+                Dim cartsVariants = (From tk In kartySklady Where tk.Katalog.VariantTyp = tKatalog.eVariantTyp.Varianta AndAlso tk.VariantRodic IsNot Nothing Select New List(Of tKarta)({tk.VariantRodic})).ToList
                 listKarty.AddRange(cartsVariants)
 
 

@@ -289,9 +289,9 @@ Partial Public Class WebObchodShoptet
             ' type. Without a catalogue rate, sadzba stays 0.
             If kat.DphSadzba IsNot Nothing Then
 
-                If WebZaznam.SadzbaDphZakladna IsNot Nothing AndAlso kat.DphSadzba.TypDph = VatType.SadzbaZakladna Then
+                If WebZaznam.SadzbaDphZakladna IsNot Nothing AndAlso kat.DphSadzba.TypDph = VatType.Základná Then
                     sadzba = WebZaznam.SadzbaDphZakladna.Percento
-                ElseIf WebZaznam.SadzbaDphZnizena IsNot Nothing AndAlso kat.DphSadzba.TypDph = VatType.SadzbaZnizena Then
+                ElseIf WebZaznam.SadzbaDphZnizena IsNot Nothing AndAlso kat.DphSadzba.TypDph = VatType.Znížená Then
                     sadzba = WebZaznam.SadzbaDphZnizena.Percento
                 Else
                     sadzba = kat.DphSadzba.Percento
@@ -506,7 +506,6 @@ Partial Public Class WebObchodShoptet
 
 #Region "Funkcie pre vedomosti importovania vysledkov po exporte"
 
-    Private Property Vystup As String
 
 
 #End Region

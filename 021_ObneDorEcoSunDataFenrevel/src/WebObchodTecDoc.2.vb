@@ -88,11 +88,11 @@ Partial Public Class WebObchodTecDoc
                         Organizacia.PostovaAdresa.Stat = fNacitajStat.Invoke(shippingaddress.state_iso, shippingaddress.country)
                     End If
                     If shippingname.Adresa.telephone.IsNotEmpty Then
-                        Dim ppppp = tKomunikacneCislo.Vytvor(uowObj, shippingname.Adresa.telephone, eTypCisla._1_telefon, Organizacia)
+                        Dim ppppp = tKomunikacneCislo.Vytvor(uowObj, shippingname.Adresa.telephone, eTypCisla.Telefón, Organizacia)
                         Organizacia.Telefon = ppppp
                     End If
                     If o.order_header.email.IsNotEmpty Then
-                        Dim pppp = tKomunikacneCislo.Vytvor(uowObj, o.order_header.email, eTypCisla._4_eMail, Organizacia)
+                        Dim pppp = tKomunikacneCislo.Vytvor(uowObj, o.order_header.email, eTypCisla.Mail, Organizacia)
                         Organizacia.Mail = pppp
                     End If
 
@@ -150,7 +150,7 @@ Partial Public Class WebObchodTecDoc
 
                     tkomcislobilling = (From xx As tKomunikacneCislo In New XPQuery(Of tKomunikacneCislo)(uowObj)).Where(fJeRovnakeCislo).FirstOrDefault
                     If tkomcislobilling Is Nothing Then
-                        tkomcislobilling = tKomunikacneCislo.Vytvor(uowObj, x.telephone, eTypCisla._1_telefon, Organizacia)
+                        tkomcislobilling = tKomunikacneCislo.Vytvor(uowObj, x.telephone, eTypCisla.Telefón, Organizacia)
                         If Organizacia.Telefon Is Nothing Then
                             Organizacia.Telefon = tkomcislobilling
                         Else

@@ -113,11 +113,11 @@ Partial Public Class WebObchodVFP
         ' Contacts go to the found or the new organisation alike. Those already stored with the
         ' same type and text are not added again.
         If org_Kon1.IsNotEmpty Then
-            SpustitImportObjednavkaVratKontakt(Vrat, org_Kon1, eTypCisla.Telefon)
+            SpustitImportObjednavkaVratKontakt(Vrat, org_Kon1, eTypCisla.Telefón)
         End If
 
         If org_Kon2.IsNotEmpty Then
-            SpustitImportObjednavkaVratKontakt(Vrat, org_Kon2, eTypCisla.Telefon)
+            SpustitImportObjednavkaVratKontakt(Vrat, org_Kon2, eTypCisla.Telefón)
         End If
 
         If org_Mail1.IsNotEmpty Then
@@ -190,8 +190,8 @@ Partial Public Class WebObchodVFP
 
                 SpustitImportObjednavkaVratFaktAdresu(Vrat, .PRE_ULICA, .PRE_MESTO, .PRE_PSC, .PRE_STAT)
 
-                If .PRE_TELEF1.IsNotEmpty Then SpustitImportObjednavkaVratKontakt(Vrat, .PRE_TELEF1, eTypCisla.Telefon)
-                If .PRE_TELEF2.IsNotEmpty Then SpustitImportObjednavkaVratKontakt(Vrat, .PRE_TELEF2, eTypCisla.Telefon)
+                If .PRE_TELEF1.IsNotEmpty Then SpustitImportObjednavkaVratKontakt(Vrat, .PRE_TELEF1, eTypCisla.Telefón)
+                If .PRE_TELEF2.IsNotEmpty Then SpustitImportObjednavkaVratKontakt(Vrat, .PRE_TELEF2, eTypCisla.Telefón)
 
                 If .P_MAIL1.IsNotEmpty Then SpustitImportObjednavkaVratKontakt(Vrat, .P_MAIL1, eTypCisla.Mail)
                 If .P_MAIL2.IsNotEmpty Then SpustitImportObjednavkaVratKontakt(Vrat, .P_MAIL2, eTypCisla.Mail)
@@ -253,7 +253,7 @@ Partial Public Class WebObchodVFP
         vrat.Nazov = pOrder.HLAVICKA.FIRMA
         vrat.ICO = pOrder.HLAVICKA.P_ICO
         vrat.TypPartnera = EnumTypPartnera.Odberatel
-        vrat.PravnySubjekt = EnumPravnySubjekt.Pravnicka_osoba
+        vrat.PravnySubjekt = EnumPravnySubjekt.Právnický
 
         vrat = SpustitImportObjednavkaVratOrganizaciuNovuDoplnSpolocne(vrat)
 
@@ -314,10 +314,10 @@ Partial Public Class WebObchodVFP
         Select Case pOdberatel.PRSUB
 
             Case "F"
-                vrat.PravnySubjekt = EnumPravnySubjekt.Fyzicka_osoba
+                vrat.PravnySubjekt = EnumPravnySubjekt.Fyzický
 
             Case "P"
-                vrat.PravnySubjekt = EnumPravnySubjekt.Pravnicka_osoba
+                vrat.PravnySubjekt = EnumPravnySubjekt.Právnický
 
             Case "O"
                 vrat.PravnySubjekt = EnumPravnySubjekt.Zahranicny_partner
@@ -330,7 +330,7 @@ Partial Public Class WebObchodVFP
         ' This runs after the code mapping, so with this setting a natural person is always stored
         ' as a foreign partner.
         If Uow.AplikaciaData.SpolocneAppData.Kaktus Then
-            If vrat.PravnySubjekt = EnumPravnySubjekt.Fyzicka_osoba Then vrat.PravnySubjekt = EnumPravnySubjekt.Zahranicny_partner
+            If vrat.PravnySubjekt = EnumPravnySubjekt.Fyzický Then vrat.PravnySubjekt = EnumPravnySubjekt.Zahranicny_partner
         End If
 
         vrat = SpustitImportObjednavkaVratOrganizaciuNovuDoplnSpolocne(vrat)

@@ -199,7 +199,7 @@ Public Class ImportXMLWebObjClickEshop
 
                     ' An organization without ICO is recorded as a natural person (FO).
                     If String.IsNullOrEmpty(organizacia.ICO) Then
-                        organizacia.PravnySubjekt = EnumPravnySubjekt.FO
+                        organizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický
                     End If
                 Else
                     ' For an existing organization, DIC and IC DPH are only overwritten when the
@@ -315,7 +315,7 @@ Public Class ImportXMLWebObjClickEshop
 
                 ' email
                 If Not String.IsNullOrWhiteSpace(oFaEmail) Then
-                    Dim objTypMail As tTypCisla = uow.FindObject(Of tTypCisla)(CriteriaOperator.Parse("TypID= ?", eTypCisla.Email))
+                    Dim objTypMail As tTypCisla = uow.FindObject(Of tTypCisla)(CriteriaOperator.Parse("TypID= ?", eTypCisla.Mail))
                     ' The same reuse rule applies to the e-mail, which is set as the
                     ' organization's Mail.
                     Dim mail As tKomunikacneCislo = uow.FindObject(Of tKomunikacneCislo)(CriteriaOperator.Parse("Organizacia.Oid=? And Cislo=? And TypCisla.Oid=?", organizacia.Oid, oFaEmail, objTypMail.Oid))
@@ -452,7 +452,7 @@ Public Class ImportXMLWebObjClickEshop
 
                         ' pridanie spôsobu platby
                         If polId.Equals("COD", StringComparison.OrdinalIgnoreCase) Then
-                            objDoklad.FormaUhrady = eFormaUhrady.Dobierka
+                            objDoklad.FormaUhrady = eFormaUhrady.DOB
                         Else
                             objDoklad.PF = True
                             objDoklad.VS = objDoklad.VS_OBJ
@@ -695,7 +695,7 @@ Public Class ImportXMLWebObjClickEshop
         End If
 
         If Not String.IsNullOrWhiteSpace(email) Then
-            Dim objTypMail As tTypCisla = uow.FindObject(Of tTypCisla)(CriteriaOperator.Parse("TypID= ?", eTypCisla.Email))
+            Dim objTypMail As tTypCisla = uow.FindObject(Of tTypCisla)(CriteriaOperator.Parse("TypID= ?", eTypCisla.Mail))
             Dim mail As tKomunikacneCislo = uow.FindObject(Of tKomunikacneCislo)(CriteriaOperator.Parse("Prevadzka.Oid=? And Cislo=? And TypCisla.Oid=?", prev.Oid, email, objTypMail.Oid))
             If mail Is Nothing Then
                 mail = New tKomunikacneCislo(uow) With {

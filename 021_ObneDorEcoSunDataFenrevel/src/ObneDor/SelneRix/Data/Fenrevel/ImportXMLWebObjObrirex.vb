@@ -123,7 +123,7 @@ Public Class ImportXMLWebObjObrirex : Inherits ImportXMLWeb
                 If lorganizacia Is Nothing = False Then
                     ' This runs for matched and new organizations alike: an empty ICO always sets
                     ' the legal form to FyzickaKPodnikaniu.
-                    If String.IsNullOrEmpty(lorganizacia.ICO) Then lorganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaKPodnikaniu
+                    If String.IsNullOrEmpty(lorganizacia.ICO) Then lorganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický
 
                     lobjed.Organizacia = lorganizacia
 
@@ -352,9 +352,9 @@ Public Class ImportXMLWebObjObrirex : Inherits ImportXMLWeb
                             ' equal to the tail of a listed id also matches. An unlisted id leaves
                             ' FormaUhrady unchanged.
                             If "DOBHU;DOB;DOBCZ;DOBAT;".Contains($"{lPayId};") Then
-                                lobjed.FormaUhrady = eFormaUhrady.Dobierka
+                                lobjed.FormaUhrady = eFormaUhrady.DOB
                             ElseIf "PV;CP;PP;".Contains($"{lPayId};") Then
-                                lobjed.FormaUhrady = eFormaUhrady.Hotovost
+                                lobjed.FormaUhrady = eFormaUhrady.HOT
                             ElseIf "OS;".Contains($"{lPayId};") Then
                                 lobjed.FormaUhrady = eFormaUhrady.Zahranicna
                             End If

@@ -13,7 +13,6 @@ Partial Public Class WebObchodTecDoc
     Inherits WebObchodBase
 
 
-    Private ReadOnly Encoding As Text.Encoding
 
 
 #Region "export - nespolocne metody"
@@ -23,7 +22,7 @@ Partial Public Class WebObchodTecDoc
     ''' </summary>
     Private Function DajFormuUhrady(eshopFormaUhrady As Integer) As (ok As Boolean, formaUhrady As eFormaUhrady)
 
-        Return (True, eFormaUhrady.Hotovost)
+        Return (True, eFormaUhrady.HOT)
 
     End Function
 
