@@ -86,7 +86,7 @@ Partial Public NotInheritable Class FenrevelAnalytikaNacitanie
             Using pohlad = New XPView(uow, GetType(SalesItem))
                 pohlad.Criteria = CriteriaOperator.And(
                     New InOperator("SkladKarta.Katalog.Oid", katalogOids.Skip(offset).Take(500)),
-                    CriteriaOperator.Parse("GCRecord Is Null And DokladFS.GCRecord Is Null And DokladFS.DL=True And DokladFS.Datum >= ? And DokladFS.Datum < ? And (DokladFS.Tpoh=? Or (DokladFS.Tpoh=? And DokladFS.Typ.TypPohybu.PIOP=True))", rok.ZaciatokObdobia(pouziteObdobie), datum.AddDays(1), MovementType.Prijemka, MovementType.PrijemkaVnutroskladova)
+                    CriteriaOperator.Parse("GCRecord Is Null And DokladFS.GCRecord Is Null And DokladFS.DL=True And DokladFS.Datum >= ? And DokladFS.Datum < ? And (DokladFS.Tpoh=? Or (DokladFS.Tpoh=? And DokladFS.Typ.TypPohybu.PIOP=True))", rok.ZaciatokObdobia(pouziteObdobie), datum.AddDays(1), MovementType.PE, MovementType.PI)
                 )
                 pohlad.Properties.Add(New ViewProperty("Katalog", SortDirection.None, "SkladKarta.Katalog.Oid", True, True))
                 Call Pole(pohlad, "Mnozstvo", "Sum(Prijem_mj)")

@@ -167,9 +167,9 @@ Public Class GenerovanieZbernychFaktur
 
         ' typDokladu is set only for Vydaj and Prijem. It is the document type that later queries
         ' and result collections are built on.
-        If GenrTypPoh = MovementType.Vydaj Then
+        If GenrTypPoh = MovementType.VE Then
             typDokladu = GetType(tDokladVE)
-        ElseIf GenrTypPoh = MovementType.Prijem Then
+        ElseIf GenrTypPoh = MovementType.PE Then
             typDokladu = GetType(tDokladPE)
         End If
     End Sub
@@ -280,7 +280,7 @@ Public Class GenerovanieZbernychFaktur
 
         ' The Finstat check runs only for issues. If it is cancelled, the run ends before the
         ' summary, and GenerovanieOK stays False.
-        If GenrTypPoh = MovementType.Vydaj AndAlso Not UnitOfWorkZberne.PotvrdVystavenieDokladovFinstat(xpColVyber.OfType(Of tDoklad), True) Then 'VÝDAJ
+        If GenrTypPoh = MovementType.VE AndAlso Not UnitOfWorkZberne.PotvrdVystavenieDokladovFinstat(xpColVyber.OfType(Of tDoklad), True) Then 'VÝDAJ
             PridajRiadok($"Generovanie zberných faktúr bolo zrušené pri overení odberateľa vo Finstate.", String.Empty, EnumObrazok.DVVarovanie)
             Exit Sub
         End If
@@ -830,9 +830,9 @@ Public Class GenerovanieZbernychFaktur
         ' The ZbernaFa link and this type mark the DL as collected, so the criteria query skips it
         ' in later runs.
         AkyDoklad.TypZbernehoDokladu = eTypZbernyDoklad.ViacDoklJedenaZbernaFa
-        If GenrTypPoh = MovementType.Vydaj Then
+        If GenrTypPoh = MovementType.VE Then
             DirectCast(AkyDoklad, tDokladVE).ZbernaFa = polozkaNew
-        ElseIf GenrTypPoh = MovementType.Prijem Then
+        ElseIf GenrTypPoh = MovementType.PE Then
             DirectCast(AkyDoklad, tDokladPE).ZbernaFa = polozkaNew
         End If
         Return polozkaNew
@@ -841,9 +841,9 @@ Public Class GenerovanieZbernychFaktur
     Private Function VyrobNovyDoklad(ByVal doklad As tDokladPEVE) As tDokladPEVE
         Dim novyPoloz As tDokladPEVE = Nothing
 
-        If GenrTypPoh = MovementType.Vydaj Then
+        If GenrTypPoh = MovementType.VE Then
             novyPoloz = New tDokladVE(UnitOfWorkZberne)
-        ElseIf GenrTypPoh = MovementType.Prijem Then
+        ElseIf GenrTypPoh = MovementType.PE Then
             novyPoloz = New tDokladPE(UnitOfWorkZberne)
         End If
 
@@ -883,15 +883,15 @@ Public Class GenerovanieZbernychFaktur
         novyPoloz.FA = True
         novyPoloz.DL = False
 
-        If GenrTypPoh = MovementType.Vydaj Then
+        If GenrTypPoh = MovementType.VE Then
             DirectCast(doklad, tDokladVE).ZbernaFa = doklad
-        ElseIf GenrTypPoh = MovementType.Prijem Then
+        ElseIf GenrTypPoh = MovementType.PE Then
             DirectCast(doklad, tDokladPE).ZbernaFa = doklad
         End If
 
-        If GenrTypPoh = MovementType.Vydaj Then
+        If GenrTypPoh = MovementType.VE Then
             novyPoloz.Typ = otGenZberParametre.TypVystDokl
-        ElseIf GenrTypPoh = MovementType.Prijem Then
+        ElseIf GenrTypPoh = MovementType.PE Then
             novyPoloz.Typ = otGenZberParametre.TypDoslyDokl
         End If
 
@@ -906,7 +906,7 @@ Public Class GenerovanieZbernychFaktur
             novyPoloz.Kurz = novyPoloz.Mena.DajKurzPreDatum(novyPoloz.Datum)
         End If
 
-        If GenrTypPoh = MovementType.Prijem Then
+        If GenrTypPoh = MovementType.PE Then
             novyPoloz.CisloKV = otGenZberParametre.CisloKV
             novyPoloz.VS = otGenZberParametre.VS
 
@@ -982,9 +982,9 @@ Public Class GenerovanieZbernychFaktur
                 Dim popis As String = $"{popisZlavy} ({percZlavyTmp}% DPH)"
                 pol.Nazov = popis
                 Select Case DirectCast(fa, tDokladFenrevelShop).Tpoh
-                    Case MovementType.Vydaj
+                    Case MovementType.VE
                         pol.Vydaj = -1D
-                    Case MovementType.Prijem
+                    Case MovementType.PE
                         pol.Prijem = -1D
                 End Select
                 pol.CenaBezDph = celkemBezDphStornoR

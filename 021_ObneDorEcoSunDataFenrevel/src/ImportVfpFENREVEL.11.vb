@@ -143,10 +143,10 @@ Partial Public Class ImportVfpFENREVEL
         oSaldo.Predpis = lVfpDoklad0.suma_dphs
         Select Case tpoh
             Case MovementType.Pe
-                Dim lVfpPok As ObneDor.EcoSun.Dbf.Import.ReceivedExternalDoc = CType(lVfpDoklad, ObneDor.EcoSun.Dbf.Import.ReceivedExternalDoc)
+                Dim lVfpPok As ObneDor.EcoSun.Dbf.Import.Pe = CType(lVfpDoklad, ObneDor.EcoSun.Dbf.Import.Pe)
                 oSaldo.VarSymbol = lVfpPok.vs
             Case MovementType.Ve
-                Dim lVfpVe As ObneDor.EcoSun.Dbf.Import.IssuedExternalDoc = CType(lVfpDoklad, ObneDor.EcoSun.Dbf.Import.IssuedExternalDoc)
+                Dim lVfpVe As ObneDor.EcoSun.Dbf.Import.Ve = CType(lVfpDoklad, ObneDor.EcoSun.Dbf.Import.Ve)
                 oSaldo.VarSymbol = lVfpVe.cisdok1.ToString
         End Select
         oSaldo.Kurz = lVfpDoklad0.kurz
@@ -330,8 +330,8 @@ Partial Public Class ImportVfpFENREVEL
 
         Next
 
-        If TypeOf (lVfpDoklad) Is ObneDor.EcoSun.Dbf.Import.ReceivedExternalDoc Then
-            Dim lFoxPrihDok As ObneDor.EcoSun.Dbf.Import.ReceivedExternalDoc = lVfpDoklad
+        If TypeOf (lVfpDoklad) Is ObneDor.EcoSun.Dbf.Import.Pe Then
+            Dim lFoxPrihDok As ObneDor.EcoSun.Dbf.Import.Pe = lVfpDoklad
             Dim lEcoPrihDok As tDokladPE = DokladNet
 
             If lFoxPrihDok.krat_rucne Then
@@ -355,7 +355,7 @@ Partial Public Class ImportVfpFENREVEL
         End If
     End Sub
 
-    Private Sub KorekciaManualKratenia(lZoznamDphPoloziek As XPCollection, lVfpDokladPE As ObneDor.EcoSun.Dbf.Import.ReceivedExternalDoc, TypDph As VatType, krat_dph As Decimal)
+    Private Sub KorekciaManualKratenia(lZoznamDphPoloziek As XPCollection, lVfpDokladPE As ObneDor.EcoSun.Dbf.Import.Pe, TypDph As VatType, krat_dph As Decimal)
 
         If krat_dph = 0 Then Exit Sub
         Dim lDphPolozky As List(Of VatItem) = lZoznamDphPoloziek.Cast(Of VatItem).Where(Function(x) x.TypDph = TypDph).ToList

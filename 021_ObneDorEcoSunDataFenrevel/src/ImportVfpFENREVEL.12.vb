@@ -395,9 +395,9 @@ Partial Public Class ImportVfpFENREVEL
         End If
         ' Received orders read VE_uhra.dbf and issued orders read PE_uhra.dbf. Any other movement
         ' type imports nothing.
-        If letpoh = MovementType.ObjednavkaPrijata Then
+        If letpoh = MovementType.OD_PFV Then
             ImportDbf(FenrevelCestaSuborRoot, "VE_uhra.dbf", GetType(tSaldo), lFilter, lImportHelper, luow, False, True)
-        ElseIf letpoh = MovementType.ObjednavkaVydana Then
+        ElseIf letpoh = MovementType.OV_PFD Then
             ImportDbf(FenrevelCestaSuborRoot, "PE_uhra.dbf", GetType(tSaldo), lFilter, lImportHelper, luow, False, True)
         End If
 
@@ -424,9 +424,9 @@ Partial Public Class ImportVfpFENREVEL
         End If
         ' Issue slips read VE_uhra.dbf and receipt slips read PE_uhra.dbf. Any other movement type
         ' imports nothing.
-        If letpoh = MovementType.Vydajka Then
+        If letpoh = MovementType.VE Then
             ImportDbf(FenrevelCestaSuborRoot, "VE_uhra.dbf", GetType(tSaldo), lFilter, lImportHelper, luow, False, True)
-        ElseIf letpoh = MovementType.Prijemka Then
+        ElseIf letpoh = MovementType.PE Then
             ImportDbf(FenrevelCestaSuborRoot, "PE_uhra.dbf", GetType(tSaldo), lFilter, lImportHelper, luow, False, True)
         End If
 
@@ -446,11 +446,11 @@ Partial Public Class ImportVfpFENREVEL
         End If
         ' Any movement type other than a received order is imported as an issued order: TypImp 2
         ' from Objv_p.dbf.
-        If letpoh = MovementType.ObjednavkaPrijata Then
+        If letpoh = MovementType.OD_PFV Then
             lImportHelper.TypImp = 1
             ImportDbf(FenrevelCestaSuborRoot, "Objd_p.dbf", GetType(tPolOPF), lFilter, lImportHelper, luow, False, False)
         Else
-            letpoh = MovementType.ObjednavkaVydana
+            letpoh = MovementType.OV_PFD
             lImportHelper.TypImp = 2
             ImportDbf(FenrevelCestaSuborRoot, "Objv_p.dbf", GetType(tPolOPF), lFilter, lImportHelper, luow, False, False)
         End If

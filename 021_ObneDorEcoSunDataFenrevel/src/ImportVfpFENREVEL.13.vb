@@ -470,13 +470,13 @@ Partial Public Class ImportVfpFENREVEL
             lDokladPDF.DL = True
             lDokladPDF.FA = True
             If TypeOf lDokladPDF Is tDokladPDFV Then
-                lDokladPDF.Tpoh = MovementType.PDFZáv
+                lDokladPDF.Tpoh = MovementType.PDFD
                 If KodytPDFF = 0 Then
                     KodytPDFF = 350
                 End If
                 lDokladPDF.Typ = uow.FindObject(GetType(tDokladTyp), CriteriaOperator.Parse("TypPohybu.Tpoh =? and TypPohybu.Kod =?", lDokladPDF.Tpoh, KodytPDFF))
             ElseIf TypeOf lDokladPDF Is tDokladPDFD Then
-                lDokladPDF.Tpoh = MovementType.PDFPoh
+                lDokladPDF.Tpoh = MovementType.PDFV
                 If KodytPDFF = 0 Then
                     KodytPDFF = 300
                 End If

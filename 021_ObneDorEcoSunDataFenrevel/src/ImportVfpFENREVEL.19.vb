@@ -227,7 +227,7 @@ Partial Public Class ImportVfpFENREVEL
             End If
         End If
 
-        If dokladTypOldVfpKod.TypPohybu.Tpoh = MovementType.Vydaj Then
+        If dokladTypOldVfpKod.TypPohybu.Tpoh = MovementType.VE Then
             If Not Left(kodTypDokladuVFP, 3) = "08E" Then
                 dokladTypOldVfpKod.DphVykazovat = vfpTypDokladu.do_dph
             End If

@@ -538,7 +538,7 @@ Partial Public Class ImportVfpFENREVEL
             lOrginalOID.PridelVlastnikaZaznamu(vprik)
             vprik.Zaz_hpr = Dbf.zaz_hpr
         End If
-        vprik.Tpoh = MovementType.VyrobnyPrikaz
+        vprik.Tpoh = MovementType.VP
 
         Dim nTyp As tDokladTyp = DajObjekt(Of tDokladTyp)(uow, CriteriaOperator.Parse("VfpKod=?", Dbf.typ), False, "", Nothing)
 

@@ -82,18 +82,18 @@ Partial Public Class ImportVfpFENREVEL
         End If
         Dim Doklad As Objednavky = Nothing
         Select Case lTpoh
-            Case MovementType.Vydajka
+            Case MovementType.VE
                 Doklad = DajVfpDbf(Of Objd)(row)
-            Case MovementType.Prijemka
+            Case MovementType.PE
                 Doklad = DajVfpDbf(Of Objv)(row)
         End Select
         ' A row with a price offer number is also imported as a price offer. If its pf flag is not
         ' set, the import stops there and no order document is created.
         If Not String.IsNullOrEmpty(Doklad.cenpo) Then
             Select Case lTpoh
-                Case MovementType.Vydajka
+                Case MovementType.VE
                     ImportCenovaPonuka(MovementType.PonukaOdb, Doklad, uow, ImportHelper)
-                Case MovementType.Prijemka
+                Case MovementType.PE
                     ImportCenovaPonuka(MovementType.PonukaObv, Doklad, uow, ImportHelper)
             End Select
 
@@ -110,7 +110,7 @@ Partial Public Class ImportVfpFENREVEL
         ' under a culture that reads that format. Only standing orders (typ TRV) use it.
         Dim lDatum As Date = CDate("01.01." & lriadok)
         Select Case lTpoh
-            Case MovementType.Vydajka
+            Case MovementType.VE
                 ' With Jalmevia and a linka longer than two characters, the match also uses order
                 ' number, VS, the first two characters of linka and the organization id. Otherwise
                 ' zaz_hov alone identifies the order.
@@ -126,7 +126,7 @@ Partial Public Class ImportVfpFENREVEL
                     lOrginalOID.PridelVlastnikaZaznamu(loDoklad)
                     strklbolo = True
                 End If
-            Case MovementType.Prijemka
+            Case MovementType.PE
                 loDoklad = uow.FindObject(Of tDokladOVPFD)(CriteriaOperator.Parse("Zaz_hov=?", zaz_hov))
                 If loDoklad Is Nothing Then
                     loDoklad = New tDokladOVPFD(uow)
@@ -139,7 +139,7 @@ Partial Public Class ImportVfpFENREVEL
             Return
         End If
         Select Case lTpoh
-            Case MovementType.Vydajka
+            Case MovementType.VE
                 Dim lObj As Objd = CType(Doklad, Objd)
                 Dim ldoc As OrderDocument = CType(loDoklad, OrderDocument)
                 If Doklad.typ = "TRV" Then
@@ -167,7 +167,7 @@ Partial Public Class ImportVfpFENREVEL
                     End If
                     ldoc.PoradieVarA = lObj.por_ci
                 End If
-            Case MovementType.Prijemka
+            Case MovementType.PE
                 Dim lObj As Objv = CType(Doklad, Objv)
                 Dim ldoc As tDokladOVPFD = CType(loDoklad, tDokladOVPFD)
                 ldoc.Datum = lObj.datum_v
@@ -240,7 +240,7 @@ Partial Public Class ImportVfpFENREVEL
         Dim lTK As String = String.Empty
         Dim lXK As String = String.Empty
         Select Case lTpoh
-            Case MovementType.Vydajka
+            Case MovementType.VE
                 lTK = "ODT"
                 lXK = "XD"
                 Dim lObj As Objd = CType(Doklad, Objd)
@@ -256,7 +256,7 @@ Partial Public Class ImportVfpFENREVEL
                         ldoc.VlastnyBU = lBankovyUcet
                     End If
                 End If
-            Case MovementType.Prijemka
+            Case MovementType.PE
                 lTK = "OVT"
                 lXK = "XV"
                 Dim lObj = CType(Doklad, Objv)
@@ -312,9 +312,9 @@ Partial Public Class ImportVfpFENREVEL
             End If
             If Doklad.zah_menp = 3 Then
                 Select Case lTpoh
-                    Case MovementType.Vydajka
+                    Case MovementType.VE
                         ltyp = "ODZ"
-                    Case MovementType.Prijemka
+                    Case MovementType.PE
                         ltyp = "OVZ"
                 End Select
             End If
@@ -334,7 +334,7 @@ Partial Public Class ImportVfpFENREVEL
             Return
         End If
 
-        If lTpoh = MovementType.Vydajka Then
+        If lTpoh = MovementType.VE Then
             If Doklad.typ = "TRV" Then
                 ' Standing orders need a type with TrvalaObjednavka on movement 400. It is created
                 ' here when absent, and such orders are never marked pf.
@@ -366,7 +366,7 @@ Partial Public Class ImportVfpFENREVEL
         ' With Baz, issued orders take the 400-ESHOP type when it exists. They are always marked
         ' pf and their VS is copied from VS_OBJ.
         If oAplikaciaData.SpolocneAppData.Baz Then
-            If lTpoh = MovementType.Vydajka Then
+            If lTpoh = MovementType.VE Then
                 ' ak ide o fenrevel shopový doklad tak nastavíme typ dokladu
                 loTyp = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", "400-ESHOP"))
                 If loTyp IsNot Nothing Then loDoklad.Typ = loTyp
@@ -402,7 +402,7 @@ Partial Public Class ImportVfpFENREVEL
 
 
         ' Supplier orders get their VAT lines before the first save.
-        If lTpoh = MovementType.Prijemka Then
+        If lTpoh = MovementType.PE Then
             PridajDPHDokladuPDF(loDoklad, lTpoh, uow)
         End If
         loDoklad.Save()

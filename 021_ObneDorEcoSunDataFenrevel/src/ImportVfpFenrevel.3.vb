@@ -68,9 +68,9 @@ Partial Public Class ImportVfpFENREVEL
             Dim NetCelkemsumVsetkyDoklady As Decimal = sqlVfpList.Sum(Function(x) x.suma)
             Dim celkemsumNet As Decimal
             ' For any type other than Vydajka or Prijemka, the NET total stays 0.
-            If typ = MovementType.Vydajka Then
+            If typ = MovementType.VE Then
                 celkemsumNet = (From x As tDokladVE In (From v As tDokladVE In New XPQuery(Of tDokladVE)(uow) Select v) Select x).Sum(Function(x) x.Celkom)
-            ElseIf typ = MovementType.Prijemka Then
+            ElseIf typ = MovementType.PE Then
                 celkemsumNet = (From x As tDokladPE In (From v As tDokladPE In New XPQuery(Of tDokladPE)(uow) Select v) Select x).Sum(Function(x) x.Celkom)
             End If
 
@@ -85,7 +85,7 @@ Partial Public Class ImportVfpFENREVEL
                 Me.zapisLogovyRiadok(String.Format("&VRozdiel: {0} VFP: {1} NET: {2}", (NetCelkemsumVsetkyDoklady - celkemsumNet), (NetCelkemsumVsetkyDoklady), (celkemsumNet)))
                 Dim sqlNetList As List(Of NetDokladyKontrola)
                 ' Every type that is not Vydajka is read as receipts (tDokladPE).
-                If typ = MovementType.Vydajka Then
+                If typ = MovementType.VE Then
                     'sqlnet list
                     sqlNetList = (From v As tDokladVE In (New XPQuery(Of tDokladVE)(uow))
                                                          Select New NetDokladyKontrola() With {

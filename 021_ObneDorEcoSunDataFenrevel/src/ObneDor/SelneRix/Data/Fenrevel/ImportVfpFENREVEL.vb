@@ -10,7 +10,7 @@ Namespace Global.ObneDor.EcoSun.Data.Fenrevel
     Partial Public Class ImportVfpFENREVEL
         Inherits ImportVfpSelnerix
 
-        Private Sub ImportVyrCisCore1(pVyrobneCislo As String, pDbfVyrCis As ObneDor.SelneRix.Dbf.Import.Vyrcis, pUow As UnitOfWorkSelneRix, pImportHelper As ImportVfp.DbfImportHelper)
+        Private Sub ImportVyrCisCore1(pVyrobneCislo As String, pDbfVyrCis As ObneDor.EcoSun.Dbf.Import.Vyrcis, pUow As UnitOfWorkSelneRix, pImportHelper As ImportVfp.DbfImportHelper)
             Dim lVyrobneCislo As tVyrobneCislo = Nothing
             Dim lQuery As DevExpress.Xpo.XPQuery(Of tVyrobneCislo) = New DevExpress.Xpo.XPQuery(Of tVyrobneCislo)(pUow)
             ' Narrows by code, record and shop in the query. The movement direction is then chosen
@@ -47,8 +47,8 @@ Namespace Global.ObneDor.EcoSun.Data.Fenrevel
             ImportVyrCisCore2(lVyrobneCislo, pDbfVyrCis, pUow, pImportHelper)
         End Sub
 
-        Private Sub ImportVyrCisCore2(pVyrCis As tVyrobneCislo, pDbfVyrCis As ObneDor.SelneRix.Dbf.Import.Vyrcis, pUow As UnitOfWorkSelneRix, pImportHelper As ImportVfp.DbfImportHelper)
-            Dim lDbfVyrCis As ObneDor.SelneRix.Dbf.Import.Vyrcis = pDbfVyrCis
+        Private Sub ImportVyrCisCore2(pVyrCis As tVyrobneCislo, pDbfVyrCis As ObneDor.EcoSun.Dbf.Import.Vyrcis, pUow As UnitOfWorkSelneRix, pImportHelper As ImportVfp.DbfImportHelper)
+            Dim lDbfVyrCis As ObneDor.EcoSun.Dbf.Import.Vyrcis = pDbfVyrCis
             ' The year of the DBF row's date chooses which year's unit of work is searched.
             Dim lRok As String = lDbfVyrCis.datum.Year.ToString()
             Dim lCurrentRok As String
@@ -112,7 +112,7 @@ Namespace Global.ObneDor.EcoSun.Data.Fenrevel
         ''' ! zastarala metoda import je ina this.ImportVyrCis(row, uow) !
         ''' </summary>
         Public Sub ImportVyrCisOld(ByVal row As DataRow, ByVal uow As UnitOfWorkSelneRix, ByVal ImportHelper As ImportVfp.DbfImportHelper)
-            Dim dbfItem As ObneDor.SelneRix.Dbf.Import.Vyrcis = Me.DajVfpDbf(Of ObneDor.SelneRix.Dbf.Import.Vyrcis)(row)
+            Dim dbfItem As ObneDor.EcoSun.Dbf.Import.Vyrcis = Me.DajVfpDbf(Of ObneDor.EcoSun.Dbf.Import.Vyrcis)(row)
             Dim zaznam As String = dbfItem.zaznam
             ' Rows without a record key are skipped, and nothing is done unless the helper carries
             ' a sales item.
@@ -195,7 +195,7 @@ Namespace Global.ObneDor.EcoSun.Data.Fenrevel
             If ListEnumueTpoh Is Nothing Then
                 ListEnumueTpoh = ObneDor.Fw.Data.EnumHelper.GetListFromEnumQuick3(GetType(MovementType), True)
             End If
-            Dim dbfItem As ObneDor.SelneRix.Dbf.Import.Cis_Pred = Me.DajVfpDbf(Of ObneDor.SelneRix.Dbf.Import.Cis_Pred)(row)
+            Dim dbfItem As ObneDor.EcoSun.Dbf.Import.Cis_Pred = Me.DajVfpDbf(Of ObneDor.EcoSun.Dbf.Import.Cis_Pred)(row)
             Dim kod As String = dbfItem.cispred
             Dim item As tPredkontaciaOasis = Nothing
             Dim itemFiltered As tPredkontaciaOasis = Nothing
@@ -251,7 +251,7 @@ Namespace Global.ObneDor.EcoSun.Data.Fenrevel
         End Sub
 
         Private Sub ImportColnySadzobnik(ByVal row As DataRow, ByVal uow As UnitOfWorkSelneRix)
-            Dim dbfItem As ObneDor.SelneRix.Dbf.Import.col_sadz = Me.DajVfpDbf(Of ObneDor.SelneRix.Dbf.Import.col_sadz)(row)
+            Dim dbfItem As ObneDor.EcoSun.Dbf.Import.col_sadz = Me.DajVfpDbf(Of ObneDor.EcoSun.Dbf.Import.col_sadz)(row)
             Dim kod As String = dbfItem.p_cols
             Dim item As tColnySadzobnik = Nothing
             If Not String.IsNullOrEmpty(kod) Then
