@@ -97,15 +97,15 @@ Public Class MostikDataFenrevelDll
         ' Only 2 to 5 have their own level; any other number, including 0 and 1, gives Prvá.
         Select Case ini.SablonaCislo
             Case 2
-                typUpom = eTypUpomienky.Stredna
+                typUpom = eTypUpomienky.Druha
             Case 3
-                typUpom = eTypUpomienky.Vysoka
+                typUpom = eTypUpomienky.PokusZmier
             Case 4
-                typUpom = eTypUpomienky.Exekúcia
+                typUpom = eTypUpomienky.Pravnik
             Case 5
-                typUpom = eTypUpomienky.Posledná
+                typUpom = eTypUpomienky.PodlaZakaziek
             Case Else
-                typUpom = eTypUpomienky.Prvá
+                typUpom = eTypUpomienky.Prva
         End Select
 
         ' A path that does not exist is ignored without an error, and Nothing is passed as the
@@ -119,11 +119,11 @@ Public Class MostikDataFenrevelDll
         End If
 
         ' The check ignores case; every value except "pdf" gives DOCX.
-        Dim ulozitAko = If(ini.FormatUlozenia.ToLower = "pdf", SaldoUpomienky.eUlozitAko.PDF, SaldoUpomienky.eUlozitAko.DOCX)
+        Dim ulozitAko = If(ini.FormatUlozenia.ToLower = "pdf", SaldoUpomienky.eUlozitAko.PDF, SaldoUpomienky.eUlozitAko.RTF)
 
         MailyEcoSun.Start(aplikaciaData)
 
-        Dim upom As New SaldoUpomienky(aplikaciaData)
+        Dim upom As New SaldoUpomienky(aplikaciaData, Nothing, Nothing, Nothing)
         upom.Predmet = ini.EmailPredmet
         upom.TestMail = ini.TestEmailAdresa
 

@@ -49,7 +49,7 @@ Return {FenrevelAnalytikaPohlad.DennyPlanZasob, FenrevelAnalytikaPohlad.RizikoZa
 End Function
 
 Public Shared Function Vytvor(ByVal data As FenrevelAnalytikaData, ByVal filter As FenrevelAnalytikaFilter, ByVal lehota As Integer, ByVal pokrytie As Integer, ByVal rezerva As Integer, ByVal pohlad As FenrevelAnalytikaPohlad) As FenrevelAnalytikaVysledok
-Dim zaklad = FenrevelAnalytikaPlanZasob.BuildPurchaseProposal(data, filter, lehota, pokrytie, rezerva)
+Dim zaklad = FenrevelAnalytikaPlanZasob.Vytvor(data, filter, lehota, pokrytie, rezerva)
 If pohlad = FenrevelAnalytikaPohlad.PlanDodavatelov Then Return Dodavatelia(data, filter, zaklad)
 Dim v = New FenrevelAnalytikaVysledok With {.Nazov = If(pohlad = FenrevelAnalytikaPohlad.DennyPlanZasob, "Denný priebeh zásob", "Riziko nedostatku zásob")}
 For Each stlpec In New String() {"_Kluc", "_Seria", "Skupina", "Sklad", "MJ", "Signál"}
