@@ -69,7 +69,7 @@ Partial Public NotInheritable Class FenrevelAnalytikaNacitanie
             data.ReklamaciePopis = "Nemáte právo čítať reklamácie."
         ElseIf DirectCast(uow, Session).GetClassInfo(GetType(tPripad)).FindMember("TypReklamacie") IsNot Nothing Then
             ' Adding one day makes DatumDo inclusive.
-            Dim criteria = CriteriaOperator.Parse("Typ = ? And TypReklamacie = ? And Organizacia Is Not Null And DatumOtvorenia >= ? And DatumOtvorenia < ?", CObj(eTypPripadu.Reklamacia), eTypReklamacie.Dodavatelska, filter.DatumOd.Date, filter.DatumDo.Date.AddDays(1))
+            Dim criteria = CriteriaOperator.Parse("Typ = ? And TypReklamacie = ? And Organizacia Is Not Null And DatumOtvorenia >= ? And DatumOtvorenia < ?", CObj(eTypPripadu.Reklamácia), eTypReklamacie.Dodávateľská, filter.DatumOd.Date, filter.DatumDo.Date.AddDays(1))
             Using vPripady = View(uow, GetType(tPripad), criteria)
                 For Each m In {"Oid", "Cislo", "Organizacia.Oid", "Organizacia.Nazov", "DatumOtvorenia", "DatumUzavretia", "Uzavrete"}
                     Pole(vPripady, m, Nothing)

@@ -176,10 +176,10 @@ Public NotInheritable Class FenrevelAnalytikaObchod
                                                     Distinct().ToList()
             ' Returns (Prijem) reduce the delivered quantity.
             Dim dodanaUDL = dodaneDetaily.Sum(Function(x) x.Vydaj - x.Prijem)
-            Dim pocetNavazujucich = navazujuce.Count(Function(x) x.Datum <= data.ObchodKuDnu)
+            Dim pocetNavazujucich = navazujuce.AsEnumerable.Count(Function(x) x.Datum <= data.ObchodKuDnu)
             ' Counts invoices lacking an issue date whatever their document date. They cannot
             ' be placed before or after the cut-off.
-            Dim pocetFA = navazujuce.Count(Function(x) x.FA AndAlso Not x.DatumVystavenia.HasValue)
+            Dim pocetFA = navazujuce.AsEnumerable.Count(Function(x) x.FA AndAlso Not x.DatumVystavenia.HasValue)
             Dim poznamka = If(pocetNavazujucich = 0, "Bez dostupnej väzby; nejde automaticky o prehratý obchod.",
                               "Preukázané dostupné väzby; stav nadväznosti nie je historický audit.")
 

@@ -164,7 +164,7 @@ Public NotInheritable Class FenrevelAnalytikaPeniaze
       ' Positive balances with no flow date are totalled separately. Negative balances go to the
       ' credit-note column instead.
       Dim nezaradene = norritec.Where(Function(x) mapa(x.Oid) Is Nothing AndAlso x.Zostatok.GetValueOrDefault > 0D).ToList
-      Dim nezaraden = norritec.Count(Function(x) x.Zostatok Is Nothing)
+      Dim nezaraden = norritec.AsEnumerable.Count(Function(x) x.Zostatok Is Nothing)
       Dim nezaraPo = nezaradene.Where(Function(x) x.Typ = 1).Sum(Function(x) x.Zostatok.Value)
       Dim nezarazZa = nezaradene.Where(Function(x) x.Typ = -1).Sum(Function(x) x.Zostatok.Value)
       Dim nezaraDobropisy = norritec.Where(Function(x) x.Zostatok.GetValueOrDefault < 0D).Sum(Function(x) Math.Abs(x.Zostatok.Value))

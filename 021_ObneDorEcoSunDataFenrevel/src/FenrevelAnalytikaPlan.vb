@@ -178,7 +178,7 @@ Public NotInheritable Class FenrevelAnalytikaPlan
             Dim postaciPokryte As Boolean = dodo >= dostzac
             ' Deviations need continuous coverage over the evaluated part. Partial actuals are
             ' still shown, but not compared with the full-month target.
-            Dim pokrytaZakazka As Boolean = postaciPokryte AndAlso PokrytaZakazka(New FenrevelAnalytikaPlanZakazky With {.DatumOtvorenia = dostzac}, data.Pokrytie, dodo)
+            Dim pokrytaZakazka As Boolean = postaciPokryte AndAlso FenrevelAnalytikaPlan.PokrytaZakazka(New FenrevelAnalytikaPlanZakazky With {.DatumOtvorenia = dostzac}, data.Pokrytie, dodo)
             Dim cast As String = If(f.DatumOd.Date <= m.Obdobie AndAlso aktualneUplne >= m.Obdobie.AddMonths(1).AddDays(-1D), "Celý vybraný mesiac", "Neúplný mesiac; cieľ je za celý mesiac")
             ' Margin uses EfektivnaMarza. The basis column records whether it is its own target,
             ' one derived from revenue and cost, or none.

@@ -256,7 +256,7 @@ Public NotInheritable Class FenrevelAnalytikaVykonnostDodavatelov
             ' closed with no date, flagged open with a close date on or before today (e.g.
             ' reopened), or closed before opening. It fills the "Reklamácie s neistým stavom"
             ' column.
-            Dim pocetNeuzavretaKDatumu = reklamacieDodavatelaZaObdobie.Count(
+            Dim pocetNeuzavretaKDatumu = reklamacieDodavatelaZaObdobie.AsEnumerable.Count(
                 Function(x) (x.AktualneUzavreta AndAlso
                              Not x.Uzavretie.HasValue) OrElse
                             (Not x.AktualneUzavreta AndAlso
@@ -281,7 +281,7 @@ Public NotInheritable Class FenrevelAnalytikaVykonnostDodavatelov
                                            reklamacieDodavatelaZaObdobie.Count -
                                                uzavreteDatovane.Count,
                                            CType(Nothing, Integer?)),
-                                      reklamacieDodavatelaZaObdobie.Count(
+                                      reklamacieDodavatelaZaObdobie.AsEnumerable.Count(
                                           Function(x) Not x.AktualneUzavreta))
             ' Complaint counts need available complaint data and a filter that is not
             ' narrowed.

@@ -551,9 +551,9 @@ Public Class GenerovanieZbernychFaktur
         ' SkladKarta.Katalog.
         Dim lZoradenie As Func(Of SalesItem, String)
         Select Case otGenZberParametre.Triedenie
-            Case eTriedeniePolozieDokladu.Katalogovecislo
+            Case eTriedeniePolozieDokladu.CisloTovaru
                 lZoradenie = Function(x As SalesItem) x.SkladKarta.Katalog.Cislo
-            Case eTriedeniePolozieDokladu.Nazov
+            Case eTriedeniePolozieDokladu.NazovTovaru
                 lZoradenie = Function(x As SalesItem) x.SkladKarta.Katalog.Nazov
             Case Else
                 lZoradenie = Function(x As SalesItem) x.PoradieRiadku.ToString()
