@@ -18,17 +18,26 @@ Public Class WebObchodSpracovanie
         _ade = pAplikaciaData
     End Sub
 
-    ''' <summary>Trieda spracovania pre typ obchodu; Nothing, ak typ nemá spracovanie.</summary>
+    ''' <summary>Trieda spracovania podľa typu obchodu (názov triedy WebObchod*).</summary>
+    Private Shared ReadOnly TriedyObchodov As New Dictionary(Of tWebObchod.eTyp, String) From {
+        {tWebObchod.eTyp.Dravaren, "WebObchodDravaren"},
+        {tWebObchod.eTyp.Shoptet, "WebObchodShoptet"},
+        {tWebObchod.eTyp.Specialized, "WebObchodSpecialized"},
+        {tWebObchod.eTyp.TecDoc, "WebObchodTecDoc"},
+        {tWebObchod.eTyp.VfpShop, "WebObchodVFP"}}
+
+    ''' <summary>
+    ''' Trieda spracovania pre typ obchodu; Nothing, ak typ nemá spracovanie. Trieda sa hľadá podľa mena v tomto
+    ''' zostavení, takže typ, ktorého trieda v zostavení nie je, sa ohlási ako nespracovateľný.
+    ''' </summary>
     Private Function DajWebObchod(pWebZaznam As tWebObchod) As WebObchodBase
-        Select Case pWebZaznam.Typ
-            Case tWebObchod.eTyp.Dravaren : Return New WebObchodDravaren(_ade, pWebZaznam)
-            Case tWebObchod.eTyp.Shoptet : Return New WebObchodShoptet(_ade, pWebZaznam)
-            Case tWebObchod.eTyp.Specialized : Return New WebObchodSpecialized(_ade, pWebZaznam)
-            Case tWebObchod.eTyp.TecDoc : Return New WebObchodTecDoc(_ade, pWebZaznam)
-            Case tWebObchod.eTyp.VfpShop : Return New WebObchodVFP(_ade, pWebZaznam)
-            Case Else : Return Nothing
-        End Select
+        Dim nazov As String = Nothing
+        If Not TriedyObchodov.TryGetValue(pWebZaznam.Typ, nazov) Then Return Nothing
+        Dim typ As Type = GetType(WebObchodSpracovanie).Assembly.GetType($"{GetType(WebObchodSpracovanie).Namespace}.{nazov}")
+        If typ Is Nothing Then Return Nothing
+        Return DirectCast(Activator.CreateInstance(typ, _ade, pWebZaznam), WebObchodBase)
     End Function
+
 
     ''' <summary>Spustí spracovanie obchodu: objednávky sa importujú, ostatné typy spracovania exportujú.</summary>
     Public Function SpracujWebObchod(pWebZaznam As tWebObchod) As Boolean
@@ -77,3 +86,4 @@ Public Class WebObchodSpracovanie
     End Sub
 
 End Class
+
