@@ -88,7 +88,7 @@ Public Class DpdStatusDataProvider
             If conversionType = GetType(DateTime) Then
                 'DpdSubor exportuje do NonDb formatu bez oddelovacov
                 Dim format = "yyyyMMddHHmmss"
-                Dim dateTime = DateTime.ParseExact(value, format, Globalization.CultureInfo.InvariantCulture)
+                Dim dateTime = Date.ParseExact(value, format, Globalization.CultureInfo.InvariantCulture)
                 Return CObj(dateTime)
             Else
                 Return Convert.ChangeType(value, conversionType)

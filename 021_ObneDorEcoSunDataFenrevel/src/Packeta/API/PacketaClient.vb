@@ -92,7 +92,7 @@ Public Class PacketaClient
     Private Sub LogData(apiData As String, dataOf As String)
         ' Logging is off when no folder is given, which is the default. File names are fixed per
         ' kind, for example Packeta_API_request.txt.
-        If IsNotEmpty(logFolder) Then StrToFile(apiData, IO.Path.Combine(logFolder, String.Format("Packeta_API_{0}.txt", dataOf)))
+        If logFolder.IsNotEmpty Then StrToFile(apiData, IO.Path.Combine(logFolder, String.Format("Packeta_API_{0}.txt", dataOf)))
     End Sub
     ''' <summary>
     ''' Serializes the request, posts it and returns the raw response text. Any exception, from
