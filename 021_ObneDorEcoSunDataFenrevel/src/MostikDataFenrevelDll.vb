@@ -255,7 +255,7 @@ Public Class MostikDataFenrevelDll
     ''' <param name="param"></param>
     Private Sub SpustiExportStavovObj(pAplikaciaData As AplikaciaData, param As MostikDataParams)
         ' Throws if VolaciObjekt is not an OrderDocument.
-        WebObchodShoptet.SpracujExportStavuObjPoZmeneStavuNaDoklade(DirectCast(param.VolaciObjekt, OrderDocument))
+        GetType(WebObchodBase).Assembly.GetType(GetType(WebObchodBase).Namespace & ".WebObchodShoptet").GetMethod("SpracujExportStavuObjPoZmeneStavuNaDoklade").Invoke(Nothing, {DirectCast(param.VolaciObjekt, OrderDocument)})
     End Sub
 
 End Class

@@ -330,7 +330,7 @@ Public Class tGenZberParametre
     ''' equals DatumV.
     ''' </summary>
     Private Function DajSplatnost() As Integer
-        If Me.TypPoh = MovementType.Prijate Then
+        If Me.TypPoh = MovementType.PE Then
             If Me.TypDoslyDokl Is Nothing Then Return 0
 
             Return Me.TypDoslyDokl.Splatnost

@@ -157,7 +157,7 @@ Public Class tGenZberParametreValidator
 
             ' For received documents, DatumV must not be after DatumP. An unset DatumP is
             ' DateTime.MinValue, so DatumP has to be filled for these.
-            If lnew.TypPoh = MovementType.Prijate AndAlso
+            If lnew.TypPoh = MovementType.PE AndAlso
                 lnew.DatumV.Date > lnew.DatumP.Date Then
                 Sprava = "Dátum vystavenia musí byť nižší ako dátum prijatia faktúry"
                 Return False
@@ -188,7 +188,7 @@ Public Class tGenZberParametreValidator
             Dim lnew As tGenZberParametre = DirectCast(BussinessObjekt, tGenZberParametre)
 
             'Kontrola typu vystaveného dokladu
-            If lnew.TypVystDokl Is Nothing And lnew.TypPoh = MovementType.Vydane Then
+            If lnew.TypVystDokl Is Nothing And lnew.TypPoh = MovementType.VE Then
                 ' A missing issued type fails only for Vydane; the default message from
                 ' NastavDefaultChybu is reported.
                 Return False
@@ -217,7 +217,7 @@ Public Class tGenZberParametreValidator
             Dim lnew As tGenZberParametre = DirectCast(BussinessObjekt, tGenZberParametre)
 
             'Kontrola typu dodávateľského dokladu
-            If lnew.TypDoslyDokl Is Nothing And lnew.TypPoh = MovementType.Prijate Then
+            If lnew.TypDoslyDokl Is Nothing And lnew.TypPoh = MovementType.PE Then
                 ' Mirrors the issued-type rule: a missing received type fails only when TypPoh
                 ' is Prijate.
                 Return False

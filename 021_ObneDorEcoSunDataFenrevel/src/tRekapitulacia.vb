@@ -275,7 +275,7 @@ Public Class tRekapitulacia
   Public Sub UpravPEoNeskladovePolozky(lQuery As IQueryable(Of tKarta), lobdobie As String)
     If Not oAplikaciaData.SpolocneAppData.Welbenex Then Exit Sub
     lobdobie = Right(String.Concat("0", lobdobie), 2)
-    Dim lFiltrovany = lQuery.Where(Function(x) CInt(x.Katalog.Charakter) = Fenrevel.tKatalog.enCharakterPrirucka.zasoba)
+    Dim lFiltrovany = lQuery.Where(Function(x) CInt(x.Katalog.Charakter) = eCharakterKarty.Skladová)
     Dim lZoskupovany = lFiltrovany.GroupBy(Function(x) New With {Key x.Konstanta})
     ' The column suffix comes from the Obdobie property, so Obdobie must be set before this
     ' runs.
