@@ -80,7 +80,7 @@ Public Class WebObchodDravaren
 
         ' The shop record is queried through Uow because XPO requires a referenced object to
         ' belong to the same session as the event.
-        Dim Udalost As New tWebObchodUdalost(Uow) With {.DatumSpustenia = Now, .WebObchod = (From w In New XPQuery(Of tWebObchod)(Uow) Where w.Oid = Me.WebZaznam.Oid).FirstOrDefault, .Typ = tWebObchodUdalost.eTypUdalosti.Good}
+        Dim Udalost As New tWebObchodUdalost(Uow) With {.DatumSpustenia = Now, .WebObchod = (From w In New XPQuery(Of tWebObchod)(Uow) Where w.Oid = Me.WebZaznam.Oid).FirstOrDefault, .Typ = tWebObchodUdalost.eTypUdalosti.Prebehlo}
 
         ' *** Stiahnutie súborov do priečinka
         Dim subory As New List(Of FileInfo)
@@ -131,7 +131,7 @@ Public Class WebObchodDravaren
             Udalost.PocetChybnych = pocetVsetkychObj - pocetImportovanych
             Udalost.Popis = $"Úspešne naimportovaných {pocetImportovanych} z {pocetVsetkychObj}."
             If pChyba <> String.Empty OrElse pocetVsetkychObj <> pocetImportovanych Then
-                Udalost.Typ = tWebObchodUdalost.eTypUdalosti.ProblemVDokumentoch
+                Udalost.Typ = tWebObchodUdalost.eTypUdalosti.PrebehloSChybou
                 Udalost.PoznamkaText &= pChyba
                 LogZapis(pChyba)
             End If
@@ -143,10 +143,10 @@ Public Class WebObchodDravaren
             Udalost.PoznamkaText = Udalost.Popis
             pChyba &= Udalost.Popis
             LogZapis(pChyba)
-            Udalost.Typ = tWebObchodUdalost.eTypUdalosti.ChybajuSubory
+            Udalost.Typ = tWebObchodUdalost.eTypUdalosti.Chyba
         End If
 
-        If Udalost.Typ <> tWebObchodUdalost.eTypUdalosti.Good Then
+        If Udalost.Typ <> tWebObchodUdalost.eTypUdalosti.Prebehlo Then
             Dim tmpText As String = $" Logy: {Path.Combine(ADE.Cesty.LogDir, "WebObchod.log")}"
             ' The full log path is used only up to 60 characters. Otherwise a fixed short form is
             ' appended.

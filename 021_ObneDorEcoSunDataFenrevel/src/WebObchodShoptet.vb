@@ -186,7 +186,7 @@ Partial Public Class WebObchodShoptet
 		udalost.WebObchod = New XPQuery(Of tWebObchod)(Me.Uow).
 								 Where(Function(w) w.Oid = WebZaznam.Oid).FirstOrDefault()
 
-		udalost.Typ = tWebObchodUdalost.eTypUdalosti.ZaznamenanaInformativnaSprava
+		udalost.Typ = tWebObchodUdalost.eTypUdalosti.Prebehlo
 
 		' Payment names are separated by ";", blanks are dropped, and each name is trimmed and
 		' lowercased. For example " Paragon ; ;CARD" gives "paragon" and "card". The lists are
@@ -244,7 +244,7 @@ Partial Public Class WebObchodShoptet
 			udalost.Popis = $"Úspešne naimportovaných {pocetUspesneSpracovanychObjednavok} z {pocetSpracovanychObjednavok}."
 			' Either an error text or a count mismatch marks the run as an error.
 			If pChyba <> String.Empty OrElse pocetSpracovanychObjednavok <> pocetUspesneSpracovanychObjednavok Then
-				udalost.Typ = tWebObchodUdalost.eTypUdalosti.ZaznamenanaChyba
+				udalost.Typ = tWebObchodUdalost.eTypUdalosti.Chyba
 				LogZapis(pChyba)
 				If udalost.PoznamkaText.IsEmpty Then
 					udalost.PoznamkaText = pChyba
@@ -259,11 +259,11 @@ Partial Public Class WebObchodShoptet
 			udalost.Popis = "Neexistuje žiadny súbor na import."
 			pChyba = pChyba & udalost.Popis
 			LogZapis(pChyba)
-			udalost.Typ = tWebObchodUdalost.eTypUdalosti.ZaznamenanaVarovnaSprava
+			udalost.Typ = tWebObchodUdalost.eTypUdalosti.PrebehloSChybou
 		End If
 
 		' Any warning or error event makes the method return False.
-		If udalost.Typ <> tWebObchodUdalost.eTypUdalosti.ZaznamenanaInformativnaSprava Then
+		If udalost.Typ <> tWebObchodUdalost.eTypUdalosti.Prebehlo Then
 			Dim dopInfo As String = $" Logy: {IO.Path.Combine(ADE.Cesty.LogDir, "WebObchod.log")}"
 			' If the combined log path is 60 characters or fewer, a fixed path text is
 			' appended instead.
