@@ -79,7 +79,7 @@ Public Class CalririoService
         If [Enum].TryParse(statusString, status) Then
             Return status
         Else
-            Return ShippingStatus.ERROR
+            Return ShippingStatus.unknown
         End If
     End Function
 #End Region
@@ -267,7 +267,7 @@ Public Class CalririoService
         Dim docsWithBalik As IEnumerable(Of tDokladVE) = documents.Where(Function(d)
                                                                              Return d.CalririoPoslane AndAlso
                                                                       Not String.IsNullOrEmpty(d.CalririoOrderId) AndAlso
-                                                                      d.CalririoStavDoruceniaBalika = ShippingStatus.HANDOVER
+                                                                      d.CalririoStavDoruceniaBalika = ShippingStatus.created
                                                                          End Function)
 
         ' One API call covers all filtered orders. The Where query is lazy and runs again in
@@ -534,7 +534,7 @@ Public Class CalririoService
             document.CislaBalikov = String.Join(";", listBalikov)
             document.CalririoKurier = $"{courier_id};{profile}"
             document.CalririoPoslane = True
-            document.CalririoStavDoruceniaBalika = ShippingStatus.HANDOVER
+            document.CalririoStavDoruceniaBalika = ShippingStatus.created
             document.CalririoOrderId = postOrderResult.Data.uploaded?.Select(Function(x) x.Id).FirstOrDefault()
 
             Dim appDataEcoSun As AplikaciaDataEcosun = uow.AplikaciaDataEcoSun

@@ -134,7 +134,7 @@ Public Class SdsService
         ' Skips records never sent and every state from Doruceny through Cancelled, so this relies
         ' on the enum order. Those states are treated as final and are not polled again.
         For Each pck In (From d In New XPQuery(Of T)(uow)
-                         Where d.SdsTransactionNum <> Decimal.Zero And Not (d.SdsStavDoruceniaBalika >= eSdsStavDoruceniaBalika.Doruceny And d.SdsStavDoruceniaBalika <= eSdsStavDoruceniaBalika.Cancelled)
+                         Where d.SdsTransactionNum <> Decimal.Zero And Not (d.SdsStavDoruceniaBalika >= eSdsStavDoruceniaBalika.Dorucenie And d.SdsStavDoruceniaBalika <= eSdsStavDoruceniaBalika.Storno)
                          Select d).ToList()
             Dim result = Await apiClient.GetTracking(pck.SdsTransactionNum)
             If result.HaveData Then
@@ -144,7 +144,7 @@ Public Class SdsService
                 success = True
                 ' Returns only parcels newly seen as delivered and not flagged SdsPoslane. The
                 ' overall success is True if any tracking call returned data.
-                If pck.SdsStavDoruceniaBalika = eSdsStavDoruceniaBalika.Doruceny AndAlso Not pck.SdsPoslane Then packages.Add(pck)
+                If pck.SdsStavDoruceniaBalika = eSdsStavDoruceniaBalika.Dorucenie AndAlso Not pck.SdsPoslane Then packages.Add(pck)
             End If
         Next
 
@@ -282,7 +282,7 @@ Public Class SdsService
         If orderResult.HaveData Then
             Dim transactionId = orderResult.Data.TransactionNum
             document.SdsTransactionNum = transactionId
-            document.SdsStavDoruceniaBalika = eSdsStavDoruceniaBalika.Vytvoreny
+            document.SdsStavDoruceniaBalika = eSdsStavDoruceniaBalika.OdoslaneDoSystemu
             document.SdsPoslane = True
             document.CisloBalika = orderResult.Data.ShipmentNum.ToString()
             Dim labelResult As DataResult(Of Byte()) = Await apiClient.GetLabels(transactionId)
