@@ -79,7 +79,7 @@ Public Class CalririoService
         If [Enum].TryParse(statusString, status) Then
             Return status
         Else
-            Return ShippingStatus.ERROR
+            Return ShippingStatus.unknown
         End If
     End Function
 #End Region
@@ -267,7 +267,7 @@ Public Class CalririoService
         Dim docsWithBalik As IEnumerable(Of tDokladVE) = documents.Where(Function(d)
                                                                              Return d.CalririoPoslane AndAlso
                                                                       Not String.IsNullOrEmpty(d.CalririoOrderId) AndAlso
-                                                                      d.CalririoStavDoruceniaBalika = ShippingStatus.HANDOVER
+                                                                      d.CalririoStavDoruceniaBalika = ShippingStatus.created
                                                                          End Function)
 
         ' One API call covers all filtered orders. The Where query is lazy and runs again in
@@ -469,7 +469,7 @@ Public Class CalririoService
         ' Cash on delivery stays 0 unless the payment form is Dobierka. Payments on linked
         ' orders flagged PF are subtracted in the document's currency. Example: Celkom 120
         ' with 20 paid in advance gives a COD of 100.
-        If document.FormaUhrady = eFormaUhrady.Dobierka Then
+        If document.FormaUhrady = eFormaUhrady.DOB Then
             dobierka.Value = CType(roundTo2(If(CType(document, tDokladFenrevelShop).CudziaMena, document.CmCelkom, document.Celkom)), Double?)
             If DirectCast(document, tDokladFS).Objednavky.Count > 0 Then
                 Dim uhradaZaloh, cmUhradaZaloh As Decimal
@@ -534,7 +534,7 @@ Public Class CalririoService
             document.CislaBalikov = String.Join(";", listBalikov)
             document.CalririoKurier = $"{courier_id};{profile}"
             document.CalririoPoslane = True
-            document.CalririoStavDoruceniaBalika = ShippingStatus.HANDOVER
+            document.CalririoStavDoruceniaBalika = ShippingStatus.created
             document.CalririoOrderId = postOrderResult.Data.uploaded?.Select(Function(x) x.Id).FirstOrDefault()
 
             Dim appDataEcoSun As AplikaciaDataEcosun = uow.AplikaciaDataEcoSun

@@ -1,5 +1,5 @@
 Imports ObneDor.EcoSun.Data.Fenrevel
-Namespace Global.ObneDor.SelneRix.Data.Fenrevel
+Namespace Global.ObneDor.EcoSun.Data.Fenrevel
 Public NotInheritable Class FenrevelAnalytikaPlanZasobDen
 Private Sub New()
 End Sub
@@ -49,7 +49,7 @@ Return {FenrevelAnalytikaPohlad.DennyPlanZasob, FenrevelAnalytikaPohlad.RizikoZa
 End Function
 
 Public Shared Function Vytvor(ByVal data As FenrevelAnalytikaData, ByVal filter As FenrevelAnalytikaFilter, ByVal lehota As Integer, ByVal pokrytie As Integer, ByVal rezerva As Integer, ByVal pohlad As FenrevelAnalytikaPohlad) As FenrevelAnalytikaVysledok
-Dim zaklad = FenrevelAnalytikaPlanZasob.BuildPurchaseProposal(data, filter, lehota, pokrytie, rezerva)
+Dim zaklad = FenrevelAnalytikaPlanZasob.Vytvor(data, filter, lehota, pokrytie, rezerva)
 If pohlad = FenrevelAnalytikaPohlad.PlanDodavatelov Then Return Dodavatelia(data, filter, zaklad)
 Dim v = New FenrevelAnalytikaVysledok With {.Nazov = If(pohlad = FenrevelAnalytikaPohlad.DennyPlanZasob, "Denný priebeh zásob", "Riziko nedostatku zásob")}
 For Each stlpec In New String() {"_Kluc", "_Seria", "Skupina", "Sklad", "MJ", "Signál"}
@@ -82,7 +82,7 @@ If Not r.IsNull("Odhad odbytu") Then
 Dim prvyHist = New Date(filter.DatumOd.Year, filter.DatumOd.Month, 1)
 If filter.DatumOd.Day <> 1 Then prvyHist = prvyHist.AddMonths(1)
 Dim poslHist = New Date(filter.DatumDo.Year, filter.DatumDo.Month, 1)
-Dim mesDopyt = pol.Where(Function(p) p.Doklad.Zdroj = FenrevelAnalytikaZdroj.SkutocnyOdbyt AndAlso p.Doklad.DL).ToLookup(Function(p) New Date(p.Doklad.Datum.Year, p.Doklad.Datum.Month, 1))
+Dim mesDopyt = pol.Where(Function(p) p.Doklad.Zdroj = FenrevelAnalytikaZdroj.Predaj AndAlso p.Doklad.DL).ToLookup(Function(p) New Date(p.Doklad.Datum.Year, p.Doklad.Datum.Month, 1))
 Dim hist = New List(Of Decimal)()
 Dim m = prvyHist
 ' History starts at the first whole month from DatumOd. It stops before the month that contains
