@@ -417,6 +417,7 @@ Public Class tVtzZariadeniePlynove
     ''' It is exposed through IVtzZariadenie, and the three inspection flags below are computed
     ''' from it.
     ''' </summary>
+    <Association("ZariadeniePlynove-Prehliadka", GetType(tPrehliadka))>
     Public ReadOnly Property Prehliadky As XPCollectionSun Implements IVtzZariadenie.Prehliadky
         Get
             Return CType(GetCollection("Prehliadky"), XPCollectionSun)
@@ -1111,6 +1112,35 @@ Public Class tVtzZariadeniePlynove
             End Get
         End Property
 
+        Public ReadOnly Property DruhZemnehoPlynu As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("DruhZemnehoPlynu"))
+            End Get
+        End Property
+
+        Public ReadOnly Property MernaHmotnost As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("MernaHmotnost"))
+            End Get
+        End Property
+
+        Public ReadOnly Property PrevadzkovyTlak As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("PrevadzkovyTlak"))
+            End Get
+        End Property
+
+        Public ReadOnly Property VybusnaKoncentracia As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("VybusnaKoncentracia"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Vyhrevnost As DevExpress.Data.Filtering.OperandProperty
+            Get
+                Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Vyhrevnost"))
+            End Get
+        End Property
     End Class
 
 #End Region

@@ -4,8 +4,8 @@ Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
 Imports ObneDor.Fw.Base
 
-Namespace Global.ObneDor.SelneRix.Data
-Partial Public Class DataSpolfunSelneRix
+Namespace Global.ObneDor.EcoSun.Data
+Partial Public Class DataSpolfunEcoSun
 
     Public Shared Function DajCriteriaAnalytUcet() As CriteriaOperator
         Return CriteriaOperator.Parse("(isnull(Neplatny) OR Neplatny = False)")

@@ -11,18 +11,8 @@ Imports DevExpress.Data.Filtering
 
 Imports ObneDor.SelneRix.Data.Extensions
 
-Namespace Global.ObneDor.SelneRix.Data
-    Partial Public Class DataSpolfunSelneRix
-        Private Const constTerminalOrgId As String = "PT"
-        Private Const constTerminalOrgNazov As String = "Platobný terminál"
-        Private Const constHotovostOrgId As String = "HOT"
-        Private Const constHotovostOrgNazov As String = "Hotovosť banka"
-        Private Const constPoukazkaOrgId As String = "DP"
-        Private Const constPoukazkaOrgNazov As String = "Poukážky"
-        Private Const constKuponOrgId As String = "KUP"
-        Private Const constKuponOrgNazov As String = "Kupón"
-        Private Const constGastroListokOrgId As String = "GL"
-        Private Const constGastroListokOrgNazov As String = "Gastro lístok"
+Namespace Global.ObneDor.EcoSun.Data
+    Partial Public Class DataSpolfunEcoSun
 
         ''' <summary>Skonvertovanie kľúčov z tabuľky dph do novo zavedených stĺpcov DphVykazKV...</summary>
         Public Shared Sub SkonvertujDphVykazKV(oAplikaciaData As AplikaciaData)
@@ -104,8 +94,8 @@ Namespace Global.ObneDor.SelneRix.Data
             ' This sort order decides the numbering: date, journal code, document kind, document
             ' number, item.
             Dim XPCPohyb = New XPCollectionSun(Of Data.tPenaznyDennik)(Uow, Nothing, {New SortProperty(NameOf(Data.tPenaznyDennik.Datum), DevExpress.Xpo.DB.SortingDirection.Ascending),
-                                                                                       New SortProperty(NameOf(Data.tPenaznyDennik.DennikDoklad) & "." & NameOf(Data.tDenDoklad.AgendaDennik) & "." & NameOf(Data.tAgendaDennik.Kod), DevExpress.Xpo.DB.SortingDirection.Ascending),
-                                                                                       New SortProperty(NameOf(Data.tPenaznyDennik.DruhDokladu) & "." & NameOf(Data.tZmluva.Druh), DevExpress.Xpo.DB.SortingDirection.Ascending),
+                                                                                       New SortProperty(NameOf(Data.tPenaznyDennik.DennikDoklad) & "." & NameOf(Data.tPenaznyDennikDoklad.AgendaDennik) & "." & NameOf(Data.tAgendaPenaznyDennik.Kod), DevExpress.Xpo.DB.SortingDirection.Ascending),
+                                                                                       New SortProperty(NameOf(Data.tPenaznyDennik.DruhDokladu) & "." & NameOf(Data.tDruhUctDokladu.Druh), DevExpress.Xpo.DB.SortingDirection.Ascending),
                                                                                        New SortProperty(NameOf(Data.tPenaznyDennik.CisloDokladu), DevExpress.Xpo.DB.SortingDirection.Ascending),
                                                                                        New SortProperty(NameOf(Data.tPenaznyDennik.Polozka), DevExpress.Xpo.DB.SortingDirection.Ascending)})
             For Each Poh In XPCPohyb

@@ -13,9 +13,9 @@ Imports System.Linq
 Imports System.Data.Linq
 Imports LinqToDB
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 
-    Partial Public Class DatoveFunkcieSelnerix
+    Partial Public Class DatoveFunkcieEcosun
 
 
         ''' <summary>

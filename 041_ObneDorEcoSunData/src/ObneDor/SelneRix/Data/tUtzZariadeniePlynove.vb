@@ -4,14 +4,14 @@ Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Data
+Namespace Global.ObneDor.EcoSun.Data
 ''' <summary>
 ''' Gas equipment record. The inspection flags below are computed from Prehliadky. VyhovujePrevadzke
 ''' is the only fitness flag that is stored.
 ''' </summary>
 <Aplikacia(eAplikaciaTyp.UTZ)> <NazovTabulky("Plynové zariadenie UTZ", "Plynové zariadenia UTZ")> <TypTabulky(TypTabulkyAttribute.Ciselnik.rSvetPrevadzka)>
 Public Class tUtzZariadeniePlynove
-    Inherits ObneDor.SelneRix.Data.tZariadenie
+    Inherits tZariadenie
 
     <NonPersistent()> Public Shared EditForm As Type
     <NonPersistent()> Public Shared GridForm As Type
