@@ -557,7 +557,7 @@ Public NotInheritable Class RozuctovanieUhradyJU
                Select Case hladina
                   Case eHladinaDPH.Nulová : baseSum = doklad.ZakladNulova
                   Case eHladinaDPH.Základná
-                     If entitySkupiny.Count(Function(g) g.First().DphSadzba IsNot Nothing AndAlso g.First().DphSadzba.TypDph = eDphTyp.Základná) <> 1 Then _
+                     If Enumerable.Count(entitySkupiny, Function(g) g.First().DphSadzba IsNot Nothing AndAlso g.First().DphSadzba.TypDph = eDphTyp.Základná) <> 1 Then _
                         Throw Chyba("chýba rozpis viacerých základných sadzieb DPH.")
                      baseSum = doklad.ZakladZakladna : dphSum = doklad.DphZakladna
                   Case Else
@@ -714,7 +714,7 @@ Public NotInheritable Class RozuctovanieUhradyJU
       If pohyb Is Nothing OrElse
          pohyb.IsDeleted OrElse
          pohyb.DphPohybu OrElse
-         pohyb.PrijemVydaj <> If(prijem, ePrijemVydaj.Prijem, ePrijemVydaj.Vydaj) OrElse
+         pohyb.PrijemVydaj <> If(prijem, eJUprijmyVydavky.PrijmyNezvysujuceZakladDane, eJUprijmyVydavky.VydavkyNeodpocitatelneOdZakladuDane) OrElse
          pohyb.StlpecPohybu = eJUpohyb.DPH_25 OrElse
          pohyb.StlpecPohybu = eJUpohyb.PlatbaDPH_30 Then _
          Throw Chyba("nastavte nedaňový " & If(prijem, "príjmový", "výdavkový") & " pohyb vratného preplatku bez DPH.")
@@ -811,7 +811,7 @@ Public NotInheritable Class RozuctovanieUhradyJU
          riadok.Poznamka = saldo.DajPoznamkuUhrady()
          riadok.HS = saldo.HS
          riadok.Zakazka = saldo.Zakazka
-         riadok.DennikDoklad.PV = If(snimka.Prijem, ePoklPohyb.Prijem, ePoklPohyb.Vydaj)
+         riadok.DennikDoklad.PV = If(snimka.Prijem, ePoklPohyb.Príjem, ePoklPohyb.Výdaj)
          riadok.DennikDoklad.NastavDruhCislo()
          riadok.Prepocet()
       Finally
