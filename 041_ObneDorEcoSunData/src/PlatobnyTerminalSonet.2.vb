@@ -180,7 +180,7 @@ Partial Public Class PlatobnyTerminalSonet
             If Not (tmp.Item1 AndAlso tmp.Item3 IsNot Nothing) OrElse tmp.Item4 Is Nothing Then
                 logAThrowEx($"Nie je možné určiť číslo transakcie - {tmp.Item2}")
             Else
-                tmpH = tmp.Item4.CisloPoslednejTransakcie.ToInt()
+                tmpH = ExtensionsLong.ToInt(tmp.Item4.CisloPoslednejTransakcie)
             End If
 
             Dim retVal As Integer = tmpH + 1
