@@ -229,7 +229,7 @@ Partial Public Class RemoteDataEcoSun : Implements IDisposable
         ' Links head-office receipts with the same DKP and close number whose origin is the daily
         ' close and which have no close document yet.
         parRemoteOasis = (From par In New XPQuery(Of tParagon)(pRemoteUow) Where par.DKP = pRemoteDU.DKP AndAlso
-                              par.CisloUzavierky = pRemoteDU.CisloUzavierky AndAlso par.Povod = ePovodDokladu.DennaUzavierka AndAlso
+                              par.CisloUzavierky = pRemoteDU.CisloUzavierky AndAlso par.Povod = tParagon.ePovod.Oasis AndAlso
                               Not par.DokladDennejUzavierkyExistuje).ToList
         For Each par In parRemoteOasis
             pRemoteDU.Paragony.Add(par)

@@ -359,7 +359,7 @@ Partial Public Class RozdielovyInvDokladHelper
             Case eSposobUpravyStavovKariet.NaVsetkychKomisnych
                 ' Cards without a catalog are excluded. A card counts as consignment if either its
                 ' catalog character or its own type says so.
-                lZoznamOid = xpoKarty.Where(Function(pol) pol.Katalog IsNot Nothing AndAlso (pol.Katalog.Charakter = eKatalogCharakter.Komisne Or pol.Typ = eKatalogCharakter.Komisne) And pol.Sklad.Oid = lSkladOid).Select(Function(pol) pol.Oid).ToList
+                lZoznamOid = xpoKarty.Where(Function(pol) pol.Katalog IsNot Nothing AndAlso (pol.Katalog.Charakter = eCharakterKarty.Komis Or pol.Typ = eTypKarty.Komis) And pol.Sklad.Oid = lSkladOid).Select(Function(pol) pol.Oid).ToList
 
                 DoplnZoznamOidDoDict(lZoznamOid)
                 Exit Sub
@@ -369,7 +369,7 @@ Partial Public Class RozdielovyInvDokladHelper
                 Exit Sub
         End Select
 
-        lZoznamOid = xpoKarty.Where(Function(pol) pol.Katalog IsNot Nothing AndAlso pol.Katalog.Charakter <> eKatalogCharakter.Komisne And pol.Typ <> eKatalogCharakter.Komisne And pol.Sklad.Oid = lSkladOid).Select(Function(pol) pol.Oid).ToList
+        lZoznamOid = xpoKarty.Where(Function(pol) pol.Katalog IsNot Nothing AndAlso pol.Katalog.Charakter <> eCharakterKarty.Komis And pol.Typ <> eTypKarty.Komis And pol.Sklad.Oid = lSkladOid).Select(Function(pol) pol.Oid).ToList
 
         DoplnZoznamOidDoDict(lZoznamOid)
 

@@ -161,7 +161,7 @@ Public Class SaldoUpomienky
         ' An organization with NeposielatUpomienky unset (null) still gets reminders. Only an
         ' explicit True excludes it.
         CriteriaKriteria = CriteriaKriteria And
-                           CriteriaOperator.Parse($"({ NameOf(tVystupRiadokUpomienka.Organizacia)}.{NameOf(tOrganizacia.NeposielatUpomienky)} = ?) Or (IsNull({NameOf(tVystupRiadokUpomienka.Organizacia)}.{NameOf(tOrganizacia.NeposielatUpomienky)}))", False)
+                           CriteriaOperator.Parse($"({ NameOf(tSaldo.Organizacia)}.{NameOf(tOrganizacia.NeposielatUpomienky)} = ?) Or (IsNull({NameOf(tSaldo.Organizacia)}.{NameOf(tOrganizacia.NeposielatUpomienky)}))", False)
 
         ' Only receivables with a positive Predpis that are not marked Uhradene qualify.
         CriteriaKriteria = CriteriaKriteria And
@@ -169,7 +169,7 @@ Public Class SaldoUpomienky
 
         ' The same opt-out rule applies to the document's Stav. Null counts as allowed.
         CriteriaKriteria = CriteriaKriteria And
-                           CriteriaOperator.Parse($"({NameOf(tVystupRiadokUpomienka.Stav)}.{NameOf(tSunSoCiselnik.NeposielatUpomienky)} = ?) Or (IsNull({NameOf(tVystupRiadokUpomienka.Stav)}.{NameOf(tSunSoCiselnik.NeposielatUpomienky)}))", False)
+                           CriteriaOperator.Parse($"({NameOf(tSaldo.Stav)}.{NameOf(tStavSaldo.NeposielatUpomienky)} = ?) Or (IsNull({NameOf(tSaldo.Stav)}.{NameOf(tStavSaldo.NeposielatUpomienky)}))", False)
 
         ' Leaves out documents that already have an event of this type logged against their
         ' Oid. This stops the same reminder level from being issued twice for one document.
