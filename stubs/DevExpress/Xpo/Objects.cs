@@ -193,12 +193,9 @@ namespace DevExpress.Xpo
         protected XPBaseObject() { }
         protected XPBaseObject(Session session) : base(session) { }
         protected XPBaseObject(Session session, XPClassInfo classInfo) : base(session, classInfo) { }
-        protected virtual void BeginEdit() { }
-        protected virtual void CancelEdit() { }
-        protected virtual void EndEdit() { }
-        void IEditableObject.BeginEdit() => BeginEdit();
-        void IEditableObject.CancelEdit() => CancelEdit();
-        void IEditableObject.EndEdit() => EndEdit();
+        public virtual void BeginEdit() { }
+        public virtual void CancelEdit() { }
+        public virtual void EndEdit() { }
     }
     [NonPersistent]
     public abstract partial class XPCustomObject : XPBaseObject
