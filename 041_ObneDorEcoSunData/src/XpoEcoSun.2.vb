@@ -43,7 +43,7 @@ Public MustInherit Class XpoEcoSun
         End Get
     End Property
 
-    Protected Overrides Sub BeginEdit()
+    Public Overrides Sub BeginEdit()
 
         MyBase.BeginEdit()
 

@@ -432,7 +432,7 @@ Partial Public Class tPamMzdyVypocet
 
     End Sub
 
-    Protected Overrides Sub EndEdit()
+    Public Overrides Sub EndEdit()
         MyBase.EndEdit()
 
     End Sub
