@@ -122,7 +122,7 @@ Partial Public NotInheritable Class NakupySluzba
 		Dim vyberMimoNakupov As Decimal
 		' Takes non-receipt lines for the same card and day that are this line or are linked to
 		' it.
-		For Each polozka As tPol In polozky.Where(Function(p) p.SkladKarta Is pol.SkladKarta AndAlso p.DatumPohybu = datumVyberu AndAlso (p Is pol OrElse (TryCast(p, tPolFS)?.PolPoh Is pol OrElse TryCast(p, tParagonPol)?.ParagonPol Is pol)) AndAlso
+		For Each polozka As tPol In polozky.Where(Function(p) p.SkladKarta Is pol.SkladKarta AndAlso DatumVyberuNakupov(p) = datumVyberu AndAlso (p Is pol OrElse p.ObalPolozkaBase Is pol) AndAlso
 			    p.Prijem_mj = 0D)
 			Dim pohybovePolozkyVyberu = Pohyby(polozka).Where(Function(pp) pp.Datum < datumVyberu).ToList()
 			Dim mn = MnozstvoVyberuNakupov(polozka)
@@ -157,27 +157,26 @@ Partial Public NotInheritable Class NakupySluzba
 		Dim karty = Nakupy(pol.SkladKarta)
 		' Reserved quantities are added back only for DL documents of movement type VE.
 		Dim zohladnieRezervacie = polFs IsNot Nothing AndAlso polFs.DokladFS.DL AndAlso polFs.DokladFS.Tpoh = eTpoh.VE
-		Dim datumUvolneniaRezervacii = DatumUvolneniaRezervacii(polFs, datumVyberu)
-		Dim rezervacieKariet = karty.Where(Function(n) n.DatumUvolnenia >= datumUvolneniaRezervacii AndAlso
-											 n.DatumPrijmu <= datumVyberu).ToDictionary(Function(n) n.Oid, Function(n) Rezervacie(n))
+		Dim datumUvolneniaRezervacii = NakupySluzba.DatumUvolneniaRezervacii(polFs, datumVyberu)
+		Dim rezervacieKariet = karty.Where(Function(n) n.DatumNakupu <= datumVyberu).ToDictionary(Function(n) n.Oid, Function(n) Rezervacie(n))
 		Dim predanePodRezervaciami = New Dictionary(Of Guid, Decimal)()
 		If zohladnieRezervacie Then
 			For Each kp In rezervacieKariet
-				predanePodRezervaciami(kp.Key) = kp.Value.Where(Function(r) r.DatumUvolnenia >= datumUvolneniaRezervacii AndAlso
-														 r.DatumPrijmu <= datumVyberu).Sum(Function(r) r.Zostatok_mj)
+				predanePodRezervaciami(kp.Key) = kp.Value.Where(Function(r) JePlatnaRezervacia(r, datumUvolneniaRezervacii) AndAlso
+														 r.DatumRezervacie <= datumVyberu).Sum(Function(r) r.Zostatok_mj)
 			Next
 		End If
-		Dim exprNakupy As Func(Of tPolFsNakup, Boolean) = Function(p) p.DatumPohybu <= datumUvolneniaRezervacii AndAlso p.DatumPrijmu > datumVyberu
+		Dim exprNakupy As Func(Of tPolFsNakup, Boolean) = Function(p) p.Datum <= datumUvolneniaRezervacii AndAlso If(p.Nakup?.DatumNakupu, Date.MinValue) > datumVyberu
 		' Vždy rátame s rezervovaným množstvom, aj keď sme si pri položke nezvolili výber rezervácií.
-		Dim fyzickyDostupneNaKarte = FyzickyDostupneNaKarte(pol.SkladKarta, datumVyberu)
+		Dim fyzickyDostupneNaKarte = NakupySluzba.FyzickyDostupneNaKarte(pol.SkladKarta, datumVyberu)
 		Dim zaviazaneDokladmi = pohybovePolozky.Where(exprNakupy).Sum(Function(p) p.Vydaj_mj)
 		' The line's own earlier issues are added back because this selection replaces them. With
 		' 20 on the card, 4 issued and 6 open, the result is 18.
 		Dim dostupnost = New DostupnostVyberu() With {.FyzickeKarty = Math.Max(0D, fyzickyDostupneNaKarte + pohybovePolozky.Sum(Function(p) p.Vydaj_mj) - vyberCelkom),
 			.VolneKarty = Math.Max(0D, fyzickyDostupneNaKarte + zaviazaneDokladmi - karty.Sum(Function(n) n.Rezervovane_mj) + predanePodRezervaciami.Sum(Function(k) k.Value) - vyberMimoNakupov)}
-		For Each nakup As tKartaStavNakup In karty.Where(Function(n) n.DatumPohybu < pol.DatumPohybu)
+		For Each nakup As tKartaStavNakup In karty.Where(Function(n) n.DatumNakupu < datumVyberu)
 			Dim nakupPohyby = pohybovePolozky.Where(Function(p) p.Nakup Is nakup).Sum(Function(p) p.Vydaj_mj)
-			Dim fyzickyDostupneKDatumu = FyzickyDostupneKDatumu(nakup, datumVyberu)
+			Dim fyzickyDostupneKDatumu = NakupySluzba.FyzickyDostupneKDatumu(nakup, datumVyberu)
 			Dim vyber = upravovanyDokladVyber.Where(Function(v) v.NakupOid = nakup.Oid)
 			' A lot can never offer more than the whole card physically holds.
 			Dim fyzickyBezVyberu = Math.Max(0D, Math.Min(dostupnost.FyzickeKarty, fyzickyDostupneKDatumu + nakupPohyby - vyber.Sum(Function(v) v.Mnozstvo)))
@@ -191,8 +190,8 @@ Partial Public NotInheritable Class NakupySluzba
 			volneKartyNeviazane = Math.Min(volneKartyNeviazane, dostupnost.VolneKarty)
 			dostupnost.Riadky.Add(New NakupnyVyber() With {.NakupOid = nakup.Oid,
 				  .Mnozstvo = Math.Max(0D, Math.Min(volneKartyNeviazane, fyzickyBezVyberu))})
-			For Each rez In rezervacieKariet(nakup.Oid).Where(Function(r) r.DatumUvolnenia >= datumUvolneniaRezervacii AndAlso
-														 r.DatumPrijmu <= datumVyberu)
+			For Each rez In rezervacieKariet(nakup.Oid).Where(Function(r) JePlatnaRezervacia(r, datumUvolneniaRezervacii) AndAlso
+														 r.DatumRezervacie <= datumVyberu)
 				Dim volneRezervacie = rez.Zostatok_mj
 				Dim nakupZaviazaneRezervacia = pohybovePolozky.Where(Function(p) p.Rezervacia Is rez).Sum(Function(p) p.Vydaj_mj)
 				Dim volneKartyRezervacia = volneRezervacie + nakupZaviazaneRezervacia - upravovanyDokladVyber.Where(Function(v) v.RezervaciaOid = rez.Oid).Sum(Function(v) v.Mnozstvo)

@@ -32,7 +32,7 @@ Partial Public NotInheritable Class NakupySluzba
                        Select Vyber = x,
                               Rez = Najdi(Of tRezervaciaNakupu)(uow, x.RezervaciaOid),
                               Nakup = Najdi(Of tKartaStavNakup)(uow, x.NakupOid)
-                       Where Rez IsNot Nothing AndAlso Nakup IsNot Nothing AndAlso JePlatnaRezervacia(Rez, organizacia, opf)
+                       Where Rez IsNot Nothing AndAlso Nakup IsNot Nothing AndAlso Rez.Organizacia Is organizacia AndAlso (Rez.PolozkaOPF Is Nothing OrElse Rez.PolozkaOPF.Oid = opf)
                        Order By Nakup.DatumNakupu, Nakup.NakupOid, Rez.DatumRezervacie, Rez.Oid
                       )
 
@@ -145,7 +145,7 @@ Partial Public NotInheritable Class NakupySluzba
             ' Quantity this line already issued from the purchase is added back to what is
             ' available to it.
             Dim priemerVydaj = (From p In realizovanePohyby
-                                Where p.Nakup IsNot Nothing AndAlso p.Nakup Is us.Nakup AndAlso (us.Rezervacia Is Nothing OrElse p.PolozkaFSNakupu IsNot Nothing) AndAlso (Not p.DalsiaRezervaciaNakupu.ZoznamOid.Contains(If(us.Rezervacia Is Nothing, Guid.Empty, us.Rezervacia.Oid)))
+                                Where p.Nakup IsNot Nothing AndAlso p.Nakup Is us.Nakup AndAlso (us.Rezervacia Is Nothing OrElse p.PolFS IsNot Nothing) AndAlso (p.Rezervacia Is Nothing OrElse p.Rezervacia.Oid <> If(us.Rezervacia Is Nothing, Guid.Empty, us.Rezervacia.Oid))
                                 Select p.Vydaj_mj).Sum()
 
             Dim akutalneVolne = FyzickyDostupneKDatumu(us.Nakup, datum) + priemerVydaj - If(prichystaneMnozstva.ContainsKey(us.Nakup.Oid), prichystaneMnozstva(us.Nakup.Oid), 0)
@@ -157,13 +157,13 @@ Partial Public NotInheritable Class NakupySluzba
             Dim volne As Decimal
 
             If us.Rezervacia Is Nothing Then
-                volne = Math.Min(v.Mnozstvo, us.Nakup.Volne_mj + realizovanePohyby.Where(Function(p) p.Nakup Is us.Nakup AndAlso p.DalsiaRezervaciaNakupu.Count = 0).Sum(Function(p) p.Vydaj_mj))
+                volne = Math.Min(v.Mnozstvo, us.Nakup.Volne_mj + realizovanePohyby.Where(Function(p) p.Nakup Is us.Nakup AndAlso p.Rezervacia Is Nothing).Sum(Function(p) p.Vydaj_mj))
             Else
-                volne = us.Rezervacia.Zostatok_mj + realizovanePohyby.Where(Function(p) p.DalsiaRezervaciaNakupu.ZoznamOid.Contains(us.Rezervacia.Oid)).Sum(Function(p) p.Vydaj_mj)
+                volne = us.Rezervacia.Zostatok_mj + realizovanePohyby.Where(Function(p) p.Rezervacia Is us.Rezervacia).Sum(Function(p) p.Vydaj_mj)
                 ' Another organisation's reservation may cover no more than the selected quantity
                 ' not tied to a reservation.
                 If us.Rezervacia.Organizacia.Oid <> organizaciaOid Then
-                    volne = Math.Min(volne, (From x In vyber Where Not SuRezervaciou(uow, pol, x) Select m = x.Mnozstvo).Sum())
+                    volne = Math.Min(volne, (From x In vyber Where x.RezervaciaOid = Guid.Empty Select m = x.Mnozstvo).Sum())
                 End If
             End If
 

@@ -36,7 +36,7 @@ Partial Public NotInheritable Class NakupySluzba
         If puvodni.Any(Function(x) x.ZdrojParagonPolOid <> Guid.Empty) Then
             ' Movements taken over from a SHOP closing may not change their net quantity, and
             ' their ZdrojDatumRok must not equal the date.
-            If puvodni.Sum(Function(x) x.Prijem_mj - x.Vydaj_mj) <> participujePrijem - participujeVydaj OrElse puvodni.Any(Function(x) datum.Date = x.ZdrojDatumRok) Then
+            If puvodni.Sum(Function(x) x.Prijem_mj - x.Vydaj_mj) <> participujePrijem - participujeVydaj OrElse puvodni.Any(Function(x) datum.Date = x.Datum.Date) Then
                 Throw New ExceptionValidaciaCommit("Položku prevzatú z uzávierky SHOP nemožno meniť; najprv riadene zrušte uzávierku.")
             End If
             Return
@@ -46,7 +46,7 @@ Partial Public NotInheritable Class NakupySluzba
         ' line is not a transfer receipt, the receipt and issue totals both match, and no
         ' movement's ZdrojDatumRok equals the date. Any other change deletes and rebuilds them.
         Dim zosumarizovanie As Boolean = puvodni.Count > 0 AndAlso vyber Is Nothing AndAlso (fs Is Nothing OrElse fs.ProtiOid = Guid.Empty OrElse participujePrijem <= 0D) AndAlso
-            puvodni.Sum(Function(x) x.Prijem_mj) = participujePrijem AndAlso puvodni.Sum(Function(x) x.Vydaj_mj) = participujeVydaj AndAlso puvodni.All(Function(x) datum.Date <> x.ZdrojDatumRok)
+            puvodni.Sum(Function(x) x.Prijem_mj) = participujePrijem AndAlso puvodni.Sum(Function(x) x.Vydaj_mj) = participujeVydaj AndAlso puvodni.All(Function(x) datum.Date <> x.Datum.Date)
         If zosumarizovanie Then
             AktualizujMnozstvaDokladu(pol, puvodni)
             If participujePrijem > 0D Then AktualizujCenuPrijmu(pol, puvodni)

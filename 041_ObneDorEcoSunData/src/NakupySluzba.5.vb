@@ -81,10 +81,10 @@ Partial Public NotInheritable Class NakupySluzba
             For Each r As tRezervaciaNakupu In Rezervacie(nakup)
                 Povol(r)
                 r.Cerpane_mj = pohyby _
-                    .Where(Function(x) x.Nakup Is nakup AndAlso x.DovodRezervacie?.Oid = r.Oid) _
+                    .Where(Function(x) x.Nakup Is nakup AndAlso x.Sposob = eSposobPohybuNakupu.Rezervacia AndAlso x.Rezervacia Is r) _
                     .Sum(Function(x) x.Vydaj_mj)
                 r.Narusene_mj = pohyby _
-                    .Where(Function(x) x.Nakup Is nakup AndAlso x.NarusenieRezervacie?.Oid = r.Oid) _
+                    .Where(Function(x) x.Nakup Is nakup AndAlso x.Sposob = eSposobPohybuNakupu.Narusenie AndAlso x.Rezervacia Is r) _
                     .Sum(Function(x) x.Vydaj_mj)
             Next
 
@@ -111,7 +111,7 @@ Partial Public NotInheritable Class NakupySluzba
     Friend Shared Sub DoplnMnozstvaDokladov(uow As UnitOfWorkEcoSun)
         ' This covers lot-crediting movements of every card in the unit of work, not just one
         ' card.
-        Dim pohyby As List(Of tPolFsNakup) = New XPQuery(Of tPolFsNakup)(uow).Where(Function(p) p.StavPohybu = eStavPohybuNakupu.PrirastokNaNakup).ToList()
+        Dim pohyby As List(Of tPolFsNakup) = New XPQuery(Of tPolFsNakup)(uow).Where(Function(p) p.Prijem_mj > 0D).ToList()
         DoplnMnozstvaDokladov(pohyby)
         Dim nakupPreDokladData As ILookup(Of tKartaStavNakup, tPolFsNakup) = pohyby.ToLookup(Function(p) p.Nakup)
         For Each n As tKartaStavNakup In New XPQuery(Of tKartaStavNakup)(uow)
@@ -132,7 +132,7 @@ Partial Public NotInheritable Class NakupySluzba
         Dim nakupOid As Guid = n.Oid
         Dim riadky As IEnumerable(Of tPolFsNakup) = NakupySluzba.Riadky(Of tPolFsNakup)(n.Uow,
                 New XPQuery(Of tPolFsNakup)(n.Uow).
-                Where(Function(p) p.Nakup.Oid = nakupOid AndAlso p.StavPohybu = eStavPohybuNakupu.PrirastokNaNakup)
+                Where(Function(p) p.Nakup.Oid = nakupOid AndAlso p.Prijem_mj > 0D)
             ).Where(AddressOf n.Uow.ImportovacieRiadky.ZahrniPohyb)
 
         PrepocitajMnozstvaDokladu(n, riadky)

@@ -11,7 +11,7 @@ Partial Public NotInheritable Class NakupySluzba
     ''' caller; True when it has been handled here.
     ''' </summary>
     Private Shared Function SynchronizujHistorickuPolozku(pol As tPol, stare As List(Of tPolFsNakup), realizovany As Boolean, datum As Date, org As Guid, prijem As Decimal, vydaj As Decimal) As Boolean
-        Dim _pohyb = stare.FirstOrDefault() : Dim _uow = pol.Uow : Dim _karta = pol.SkladKarta : Dim _stav = CType(If(realizovany, eStavPohybuNakupu.Realizovany, eStavPohybuNakupu.Rezervovany), eStavPohybuNakupu)
+        Dim _pohyb = stare.FirstOrDefault() : Dim _uow = pol.Uow : Dim _karta = pol.SkladKarta : Dim _stav = CType(If(realizovany, eStavPohybuNakupu.Realizovany, eStavPohybuNakupu.Planovany), eStavPohybuNakupu)
 
         Dim _zostava = stare.Where(Function(p) p.StavPohybu = eStavPohybuNakupu.Pociatocny).ToList()
         If _zostava.Count = 0 Then
@@ -21,13 +21,13 @@ Partial Public NotInheritable Class NakupySluzba
             If pol.NovyZaznam OrElse _karta.NakupyPociatocnyNakupOid.Equals(Guid.Empty) OrElse datum.Date > _karta.NakupyOd.Date OrElse stare.Any(Function(p) p.StavPohybu = eStavPohybuNakupu.Realizovany) Then Return False
         End If
         If _karta.NakupyPrenosRozpracovany Then Throw New ExceptionValidaciaCommit("Dokončite rozpracovanú ročnú aktualizáciu nákupov.")
-        If _zostava.Any(Function(p) p.Uid = org) OrElse datum.Date > _karta.NakupyOd.Date Then
+        If _zostava.Any(Function(p) p.Karta IsNot _karta) OrElse datum.Date > _karta.NakupyOd.Date Then
             Throw New ExceptionValidaciaCommit("Presun dokladu zahrnutého v počiatočnom stave na inú kartu alebo za hranicu zavedenia vyžaduje riadenú rekonštrukciu.")
         End If
         If ZoznamVyberu(pol) IsNot Nothing Then Throw New ExceptionValidaciaCommit("Historická korekcia počiatočného stavu nemôže spätne čerpať novú rezerváciu. Použite aktuálny výdaj alebo rekonštrukciu histórie.")
 
         ' Old movements still mid-transfer with unchanged quantities need no rewrite.
-        If stare.Count > 0 AndAlso stare.All(Function(p) p.PrenosRozpracovany) AndAlso stare.Sum(Function(p) p.Prijem_mj) = prijem AndAlso stare.Sum(Function(p) p.Vydaj_mj) = vydaj Then Return True
+        If stare.Count > 0 AndAlso stare.All(Function(p) p.Karta.NakupyPrenosRozpracovany) AndAlso stare.Sum(Function(p) p.Prijem_mj) = prijem AndAlso stare.Sum(Function(p) p.Vydaj_mj) = vydaj Then Return True
         Dim _nakup = Najdi(Of tKartaStavNakup)(_uow, _karta.NakupyPociatocnyNakupOid)
         If _nakup Is Nothing Then Throw New ExceptionValidaciaCommit("Chýba označený počiatočný nákup pre historickú opravu.")
         ' For example, realized with receipt 10 and issue 4 gives a target of 6; if the old
