@@ -23,23 +23,23 @@ Partial Public NotInheritable Class NakupySluzba
         Dim cielStavy As List(Of tKartaStavNakup) = Riadky(Of tKartaStavNakup)(ciel, New XPQuery(Of tKartaStavNakup)(ciel))
         Dim zdrojoveRezervacie As List(Of tRezervaciaNakupu) = If(zdrojovyNakupy, Riadky(Of tRezervaciaNakupu)(zdroj, New XPQuery(Of tRezervaciaNakupu)(zdroj)), New List(Of tRezervaciaNakupu)())
         Dim cieloveRezervacie As List(Of tRezervaciaNakupu) = Riadky(Of tRezervaciaNakupu)(ciel, New XPQuery(Of tRezervaciaNakupu)(ciel))
-        Dim historiePolozky As List(Of tPolFsNakup) = If(zdrojovyNakupy, New XPQuery(Of tPolFsNakup)(zdroj).Where(Function(p) p.Nakup Is Nothing AndAlso p.StavPohybu = eStavPohybuTabulky.Aktualny).ToList(), New List(Of tPolFsNakup)())
+        Dim historiePolozky As List(Of tPolFsNakup) = If(zdrojovyNakupy, New XPQuery(Of tPolFsNakup)(zdroj).Where(Function(p) p.Nakup Is Nothing AndAlso p.StavPohybu = eStavPohybuNakupu.Realizovany).ToList(), New List(Of tPolFsNakup)())
         Dim cielovaHistoria As List(Of tPolFsNakup) = Riadky(Of tPolFsNakup)(ciel, New XPQuery(Of tPolFsNakup)(ciel).
-            Where(Function(p) p.Sposob = eSposobPoloziekFS.PrenosMedziROK))
+            Where(Function(p) p.Sposob = eSposobPohybuNakupu.VyrovnaniePociatocneho))
         karty = New List(Of Tuple(Of tKarta, tKarta))()
-        For Each k In New XPQuery(Of tKarta)(zdroj).ToList().Where(Function(xk) xk.Aktivna AndAlso xk.SkupinaKariet Is Nothing)
+        For Each k In New XPQuery(Of tKarta)(zdroj).ToList().Where(Function(xk) xk.Katalog.Charakter <> eCharakterKarty.Neskladová)
             If k.VydajDenny <> Decimal.Zero Then Throw New ExceptionValidaciaCommit("Pred ročným prenosom dokončite dennú uzávierku SHOP.")
-            Dim zdrojovePrijate As Decimal = historiePolozky.Where(Function(p) p.Nakup Is k).Sum(Function(p) p.Vydaj_mj)
+            Dim zdrojovePrijate As Decimal = historiePolozky.Where(Function(p) p.Karta Is k).Sum(Function(p) p.Vydaj_mj)
             ' Lot stock minus history issues must equal Stav12. For example, lots 10 and 5 with
             ' issues 3 require Stav12 = 12.
-            If zdrojovyNakupy AndAlso stavy.Where(Function(n) n.Nakup Is k).Sum(Function(n) n.Stav_mj) - zdrojovePrijate <> k.Stav12 Then Throw New ExceptionValidaciaCommit("Nákupy zdrojovej karty nesúhlasia so skladom. Najprv vykonajte kontrolovaný prepočet.")
+            If zdrojovyNakupy AndAlso stavy.Where(Function(n) n.Karta Is k).Sum(Function(n) n.Stav_mj) - zdrojovePrijate <> k.Stav12 Then Throw New ExceptionValidaciaCommit("Nákupy zdrojovej karty nesúhlasia so skladom. Najprv vykonajte kontrolovaný prepočet.")
             Dim cielova As tKarta = ciel.GetObjectByKey(Of tKarta)(k.Oid)
             If cielova Is Nothing Then
                 ' With dovolNoveKarty set, cards missing in the target are skipped instead of
                 ' failing.
                 If dovolNoveKarty Then Continue For
                 ' A card with zero stock and no lots may be absent in the target.
-                If k.Stav12 = Decimal.Zero AndAlso Not stavy.Any(Function(n) n.Nakup Is k) Then Continue For
+                If k.Stav12 = Decimal.Zero AndAlso Not stavy.Any(Function(n) n.Karta Is k) Then Continue For
                 Throw New ExceptionValidaciaCommit("Do cieľového roka nebola prenesená skladová karta s otvoreným stavom.")
             End If
             karty.Add(Tuple.Create(k, cielova))
@@ -49,29 +49,29 @@ Partial Public NotInheritable Class NakupySluzba
         For Each p In karty
             Dim karta = p.Item1
             Dim cieloveKarta = p.Item2
-            Dim vydajMieru = historiePolozky.Where(Function(v) v.Nakup Is karta).Sum(Function(v) v.Vydaj_mj)
-            Dim zdrojovy = cielStavy.FirstOrDefault(Function(n) n.Nakup Is karta)
+            Dim vydajMieru = historiePolozky.Where(Function(v) v.Karta Is karta).Sum(Function(v) v.Vydaj_mj)
+            Dim zdrojovy = cielStavy.FirstOrDefault(Function(n) n.Karta.Oid = karta.Oid)
             ' This falls back to an uncarried target lot keyed by the card Oid, but only when the
             ' target card has an opening stock.
-            If zdrojovy Is Nothing AndAlso p.Item2.Stav00 <> Decimal.Zero Then zdrojovy = cielStavy.FirstOrDefault(Function(n) n.Identita = karta.Oid AndAlso n.Nakup Is Nothing AndAlso n.PrenesenaZRoka = 0 AndAlso n.Historia = eHistoriaNakupov.Aktualne)
+            If zdrojovy Is Nothing AndAlso p.Item2.Stav00 <> Decimal.Zero Then zdrojovy = cielStavy.FirstOrDefault(Function(n) n.Oid = karta.Oid AndAlso n.PrenesenaZRoka = 0 AndAlso Not n.IsDeleted)
             ' Open mode carries the card as one lot. It always applies when the source has
             ' purchases off, and otherwise only when the target already holds an opening or an
             ' earlier carry.
             Dim prenesteOtvorene = CType(Not zdrojovyNakupy OrElse (zdrojovy IsNot Nothing AndAlso (p.Item2.Stav00 <> Decimal.Zero OrElse zdrojovy.PrenesenaZRoka <> 0)), Boolean)
             Dim identity As List(Of Guid)
             If prenesteOtvorene Then
-                If zdrojovy Is Nothing Then zdrojovy = cielStavy.SingleOrDefault(Function(n) Not n.Nakup Is Nothing AndAlso n.Nakup.Oid = karta.Oid AndAlso n.PrenesenaZRoka = Rok(zdroj) AndAlso n.Historia = eHistoriaNakupov.Aktualne)
+                If zdrojovy Is Nothing Then zdrojovy = cielStavy.SingleOrDefault(Function(n) n.Karta.Oid = karta.Oid AndAlso n.PrenesenaZRoka = Rok(zdroj) AndAlso Not n.IsDeleted)
                 identity = New List(Of Guid) From {If(zdrojovy Is Nothing, karta.Oid, zdrojovy.Oid)}
             Else
-                identity = stavy.Where(Function(n) n.Nakup IsNot Nothing AndAlso n.Nakup.Oid = karta.Oid AndAlso n.PrenesenaZRoka = 0 AndAlso n.Historia = eHistoriaNakupov.Aktualne).Select(Function(n) n.Oid).Concat(
-                    cielStavy.Where(Function(n) n.Nakup Is Nothing AndAlso n.Identita = karta.Oid AndAlso n.PrenesenaZRoka = 0 AndAlso n.Historia = eHistoriaNakupov.Aktualne).Select(Function(n) n.Oid)).ToList()
+                identity = stavy.Where(Function(n) n.Karta Is karta AndAlso n.PrenesenaZRoka = 0 AndAlso Not n.IsDeleted).Select(Function(n) n.Oid).Concat(
+                    cielStavy.Where(Function(n) n.Oid = karta.Oid AndAlso n.PrenesenaZRoka = 0 AndAlso Not n.IsDeleted).Select(Function(n) n.Oid)).ToList()
                 ' The card Oid identity absorbs history issues that are not tied to a lot.
                 If vydajMieru > Decimal.Zero Then identity.Add(karta.Oid)
                 identity = identity.Distinct().ToList()
             End If
             For Each nakup As Guid In identity
-                Dim zdrojovyPrenesenyStav = If(prenesteOtvorene, Nothing, stavy.FirstOrDefault(Function(n) n.Nakup Is karta AndAlso n.Identita = nakup AndAlso n.Historia = eHistoriaNakupov.Aktualne))
-                Dim cielovyStav As tKartaStavNakup = cielStavy.FirstOrDefault(Function(n) n.Nakup Is Nothing AndAlso n.Identita = nakup AndAlso n.Historia = eHistoriaNakupov.Aktualne)
+                Dim zdrojovyPrenesenyStav = If(prenesteOtvorene, Nothing, stavy.FirstOrDefault(Function(n) n.Karta Is karta AndAlso n.Oid = nakup AndAlso Not n.IsDeleted))
+                Dim cielovyStav As tKartaStavNakup = cielStavy.FirstOrDefault(Function(n) n.Oid = nakup AndAlso Not n.IsDeleted)
 
                 ' A target lot carried from another source year is rejected.
                 If cielovyStav IsNot Nothing AndAlso cielovyStav.PrenesenaZRoka <> 0 AndAlso cielovyStav.PrenesenaZRoka <> zdrojovyRok Then Throw New ExceptionValidaciaCommit("Cieľový nákup pochádza z iného ročného prenosu.")
@@ -94,7 +94,7 @@ Partial Public NotInheritable Class NakupySluzba
                 ' Zero keeps the current kind.
                 If pociatocny < 0 Then druh = eDruhPovoduNakupu.NepokrytyPociatocny
                 If pociatocny > 0 AndAlso druh = eDruhPovoduNakupu.NepokrytyPociatocny Then druh = eDruhPovoduNakupu.Pociatocny
-                Dim pouzite = If(cielovyStav Is Nothing, Decimal.Zero, cielovaHistoria.Where(Function(x) x.Identita = nakup).Sum(Function(x) x.Prijem_mj - x.Vydaj_mj))
+                Dim pouzite = If(cielovyStav Is Nothing, Decimal.Zero, cielovaHistoria.Where(Function(x) x.Nakup IsNot Nothing AndAlso x.Nakup.Oid = nakup).Sum(Function(x) x.Prijem_mj - x.Vydaj_mj))
                 Dim zmenaNeuzavrete = pociatocny + If(cielovyStav Is Nothing, Decimal.Zero, cielovyStav.Prijem_mj - cielovyStav.Vydaj_mj)
                 ' A negative zniz means the reduced opening is already consumed in the target.
                 ' Only uncovered lots may go negative.
@@ -106,10 +106,10 @@ Partial Public NotInheritable Class NakupySluzba
                 ' below zero.
                 If cielovyStav IsNot Nothing AndAlso druh <> eDruhPovoduNakupu.NepokrytyPociatocny AndAlso NajmensiHistorickyStav(cielovyStav, True) + pociatocny - cielovyStav.PociatocnyStav_mj < Decimal.Zero Then Throw New ExceptionValidaciaCommit("Ročná aktualizácia by vytvorila záporný historický stav cieľa.")
                 Dim vysledok As New RocnyNakup With {.Zdroj = zdrojovyPrenesenyStav, .Ciel = cielovyStav, .Karta = p.Item2, .Pociatocny = pociatocny, .Preneseny = preneseny, .Identita = nakup, .Druh = druh}
-                Dim zdroje As List(Of tRezervaciaNakupu) = zdrojoveRezervacie.Where(Function(r) r.Nakup Is karta AndAlso r.Identita = nakup AndAlso r.Historia = eHistoriaNakupov.Aktualne).ToList()
+                Dim zdroje As List(Of tRezervaciaNakupu) = zdrojoveRezervacie.Where(Function(r) r.Nakup.Karta Is karta AndAlso r.Nakup.Oid = nakup AndAlso Not r.IsDeleted).ToList()
                 Dim identityRezervacii As List(Of Guid) = zdroje.Select(Function(r) r.Oid).Concat(
-                    cieloveRezervacie.Where(Function(r) If(prenesteOtvorene, r.Karta Is karta AndAlso r.PrenesenaZRoka = 0, r.Nakup Is karta AndAlso r.Identita = nakup) AndAlso (prenesteOtvorene OrElse r.Historia = eHistoriaNakupov.Aktualne)).Select(Function(r) r.Oid)).Distinct().ToList()
-                Dim zasoba = cieloveRezervacie.Where(Function(r) r.Karta Is karta AndAlso r.PrenesenaZRoka = 0).Sum(Function(r) r.Zostatok_mj)
+                    cieloveRezervacie.Where(Function(r) If(prenesteOtvorene, r.Nakup.Karta.Oid = karta.Oid AndAlso r.PrenesenaZRoka = 0, r.Nakup.Oid = nakup) AndAlso (prenesteOtvorene OrElse Not r.IsDeleted)).Select(Function(r) r.Oid)).Distinct().ToList()
+                Dim zasoba = cieloveRezervacie.Where(Function(r) r.Nakup.Karta.Oid = karta.Oid AndAlso r.PrenesenaZRoka = 0).Sum(Function(r) r.Zostatok_mj)
                 For Each rezervacia In identityRezervacii
                     Dim zdrojovaPrenesenaRezervacia = zdroje.FirstOrDefault(Function(r) r.Oid = rezervacia)
                     Dim cielovaPrenesenaRezervacia = cieloveRezervacie.FirstOrDefault(Function(r) r.Oid = rezervacia)
