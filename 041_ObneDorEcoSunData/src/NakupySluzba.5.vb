@@ -63,7 +63,7 @@ Partial Public NotInheritable Class NakupySluzba
         OverKartu(karta, Date.Today)
         Dim karta_oid As Guid = karta.Oid
 
-        Dim pohyby As List(Of tPolFsNakup) = Riadky(Of tPolFsNakup)(uow, New XPQuery(Of tPolFsNakup)(uow).Where(Function(x) x.Karta.Oid = karta_oid)).Where(AddressOf uow.ImportovacieRiadky.ZahrniPohyb).ToList()
+        Dim pohyby As List(Of tPolFsNakup) = Riadky(Of tPolFsNakup)(uow, New XPQuery(Of tPolFsNakup)(uow).Where(Function(x) x.Karta.Oid = karta_oid)).Where(Function(p) Not p.IsDeleted).ToList()
         ' Document quantities are filled before the lookup, so the per-lot totals below
         ' include them.
         DoplnMnozstvaDokladov(pohyby)
@@ -133,7 +133,7 @@ Partial Public NotInheritable Class NakupySluzba
         Dim riadky As IEnumerable(Of tPolFsNakup) = NakupySluzba.Riadky(Of tPolFsNakup)(n.Uow,
                 New XPQuery(Of tPolFsNakup)(n.Uow).
                 Where(Function(p) p.Nakup.Oid = nakupOid AndAlso p.Prijem_mj > 0D)
-            ).Where(AddressOf n.Uow.ImportovacieRiadky.ZahrniPohyb)
+            ).Where(Function(p) p IsNot odoberany)
 
         PrepocitajMnozstvaDokladu(n, riadky)
     End Sub

@@ -94,7 +94,7 @@ Partial Public NotInheritable Class NakupySluzba
 
         If zostatok = 0 Then Return
 
-        For Each nakup In Nakupy(pol.SkladKarta).Where(Function(x) Not x.JeE_shop_tovar).OrderBy(Function(x) x.DatumNakupu).ThenBy(Function(x) x.NakupOid)
+        For Each nakup In Nakupy(pol.SkladKarta).OrderBy(Function(x) x.DatumNakupu).ThenBy(Function(x) x.NakupOid)
             Dim kryt = Math.Min(zostatok, DostupneKDatumu(nakup, datum) - If(rezervaciaCerpania.ContainsKey(nakup.Oid), rezervaciaCerpania(nakup.Oid), 0D))
             If kryt <= 0 Then
                 Continue For
