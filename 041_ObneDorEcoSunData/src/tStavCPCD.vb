@@ -24,7 +24,7 @@ Public Class tStavCPCD
         End Set
     End Property
 
-    Protected Overrides Sub BeginEdit()
+    Public Overrides Sub BeginEdit()
         MyBase.BeginEdit()
 
         If NovyZaznam Then

@@ -52,7 +52,7 @@ Public Class tStavOD
         End Set
     End Property
 
-    Protected Overrides Sub BeginEdit()
+    Public Overrides Sub BeginEdit()
         MyBase.BeginEdit()
 
         If NovyZaznam Then
