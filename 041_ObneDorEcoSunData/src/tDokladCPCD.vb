@@ -258,7 +258,7 @@ Public Class tDokladCPCD
     End If
   End Sub
 
-  Protected Overrides Sub BeginEdit()
+  Public Overrides Sub BeginEdit()
     MyBase.BeginEdit()
     If NovyZaznam Then
       ' A new document starts in the state whose Popis is "Rozpracovaná". If no such state

@@ -1116,7 +1116,7 @@ Public Class tDokladODPFV
 		End If
 	End Sub
 
-	Protected Overrides Sub BeginEdit()
+	Public Overrides Sub BeginEdit()
 		MyBase.BeginEdit()
 		If NovyZaznam Then
 			ZalohaPercento = Uow.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.ZalohaPDF
