@@ -214,7 +214,7 @@ Public MustInherit Class GeneratorDavkyFS
         ' type's lines for GenerujPolozky, and it stays set to the last type afterwards.
         For Each d In From dd In kontaciaHromadna
                        Group dd By dd.DruhDokladu Into g = Group
-                       Select druh = DruhDokladu
+                       Select New With {.druh = DruhDokladu}
             kontaciaHromadna.Filter = CriteriaOperator.Parse("DruhDokladu=?", d.druh)
 
             GenerujDoklad(d.druh)
@@ -224,7 +224,7 @@ Public MustInherit Class GeneratorDavkyFS
     Protected Sub GenerujHromadnyFaDoklad()
         For Each d In From dd In kontaciaHromadna
                        Group dd By dd.DruhDokladu Into g = Group
-                       Select druh = DruhDokladu
+                       Select New With {.druh = DruhDokladu}
             kontaciaHromadna.Filter = CriteriaOperator.Parse("DruhDokladu=?", d.druh)
 
             GenerujDoklad(d.druh)

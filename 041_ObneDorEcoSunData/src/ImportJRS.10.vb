@@ -277,7 +277,7 @@ Partial Public Class ImportJRS
                     End If
                     tPamPracovnyPomer.Platnost = ImpDatumMin
 
-                    Dim planovacikal As tPlanovacieKalendare = uow.FindObject(Of tPlanovacieKalendare)(CriteriaOperator.Parse(String.Format("{0}=?", NameOf(ObneDor.Fw.Data.tPlanovacieKalendare.Zakladny)), True))
+                    Dim planovacikal As tPlanovacieKalendare = uow.FindObject(Of tPlanovacieKalendare)(CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tPlanovacieKalendare.Zakladny)), True))
                     If Not planovacikal Is Nothing Then
                         pamPracPomer.Parametre.PlanovaciKalendar = planovacikal
                     End If
@@ -460,7 +460,7 @@ Partial Public Class ImportJRS
                     Case "HOD"
                         novyPomer.Parametre.OdmenovanieDohody = enumDruhOdmenovaniaDohody.Hodinovo_odmeňovaný
                     Case Else
-                        novyPomer.Parametre.OdmenovanieDohody = enumDruhOdmenovaniaDohody.Iný
+                        novyPomer.Parametre.OdmenovanieDohody = Nothing
                 End Select
             End If
         End If

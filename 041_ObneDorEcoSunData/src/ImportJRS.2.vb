@@ -121,7 +121,7 @@ Partial Public Class ImportJRS
                 Dim status As Integer = 0
                 ' The own organization is loaded into this unit of work so it can be assigned to
                 ' new employees created in the same session.
-                Dim SpolocnostPredviaz As tOrganizacia = Session.FindObject(Of tOrganizacia)(CriteriaOperator.Parse(NameOf(XPObjektEcoSun.Oid) & "=?", CType(Me.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia.Oid))
+                Dim SpolocnostPredviaz As tOrganizacia = Session.FindObject(Of tOrganizacia)(CriteriaOperator.Parse(NameOf(XpoEcoSun.Oid) & "=?", CType(Me.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia.Oid))
                 Dim pocitadlo As Integer = 0
 
                 RaiseEvent Informuj("Import zamestnancov", String.Empty, String.Empty, -1, JRSKmenDataTable.Rows.Count)

@@ -77,7 +77,7 @@ Partial Public Class ImportJRS
 
                     If losob = 0 Then Continue For
 
-                    lPP = lUow.FindObject(Of tPamPracovnyPomer)(CriteriaOperator.Parse($"{NameOf(tKmen.Cislo)}=?", losob))
+                    lPP = lUow.FindObject(Of tPamPracovnyPomer)(CriteriaOperator.Parse($"{NameOf(tPamPracovnyPomer.Cislo)}=?", losob))
                     If lPP Is Nothing Then Continue For
 
                     ' If no item definition has this code, the item is still saved, with
@@ -188,7 +188,7 @@ Partial Public Class ImportJRS
                     Dim lPriemer = CDec(lRow("D").ToString.Trim())
                     If lPriemer = 0 Then Continue For
 
-                    lPracPomer = lUow.FindObject(Of tPamPracovnyPomer)(CriteriaOperator.Parse($"{NameOf(tKmen.Cislo)}=?", losob))
+                    lPracPomer = lUow.FindObject(Of tPamPracovnyPomer)(CriteriaOperator.Parse($"{NameOf(tPamPracovnyPomer.Cislo)}=?", losob))
                     If lPracPomer Is Nothing Then Continue For
 
                     Dim lmeno As String = lRow("meno").ToString.Trim()

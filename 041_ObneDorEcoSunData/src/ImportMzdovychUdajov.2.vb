@@ -112,35 +112,35 @@ Partial Public Class ImportMzdovychUdajov
                     ' comma separated.
                     lKat11 = row.Item("katego").ToString.Trim.Contains("11")
                     If lKat11 Then
-                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.Riadovy)
+                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.Jednicoví_zamestnanci)
                     End If
                     lKat12 = row.Item("katego").ToString.Trim.Contains("12")
                     If lKat12 Then
-                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.Pohotovost)
+                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.Réžijní_zamestnanci)
                     End If
                     lKat22 = row.Item("katego").ToString.Trim.Contains("22")
                     If lKat22 Then
-                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.PracPohotovost)
+                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.THP_zamestnanci)
                     End If
                     lKat31 = row.Item("katego").ToString.Trim.Contains("31")
                     If lKat31 Then
-                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.OstatneZamestnanie)
+                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.Pomocný_obslužný_personál)
                     End If
                     lKat41 = row.Item("katego").ToString.Trim.Contains("41")
                     If lKat41 Then
-                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.DlUvol)
+                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.Učni)
                     End If
                     lKat62 = row.Item("katego").ToString.Trim.Contains("62")
                     If lKat62 Then
-                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.ObvNeschop)
+                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.Réžijní_nevýrobná_činnosť)
                     End If
                     lKat72 = row.Item("katego").ToString.Trim.Contains("72")
                     If lKat72 Then
-                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.Skolenie)
+                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.THP_nevýrobná_činnosť)
                     End If
                     lKat82 = row.Item("katego").ToString.Trim.Contains("82")
                     If lKat82 Then
-                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.Prestavka)
+                        doplnlKATEGO(lPracFunkcia, enumKategoriaCinnostPam.POP_nevýrobná_činnosť)
                     End If
 
                     Dim lMzdPolozky As String = String.Empty

@@ -167,7 +167,7 @@ Partial Public Class ImportMzdovychUdajov
                             If Not uowPAMPracPomer Is Nothing Then
 
                                 Dim uowDefMzdPolozka As tDefiniciaMzdovaPolozka = Nothing
-                                Dim uowDefNepritomnostPolozka As tNepritomnostDruh = Nothing
+                                Dim uowDefNepritomnostPolozka As tPamNepritomnost = Nothing
 
                                 Informuj = String.Empty
 

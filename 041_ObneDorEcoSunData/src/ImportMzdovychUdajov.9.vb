@@ -174,8 +174,8 @@ Partial Public Class ImportMzdovychUdajov
                     lKmen.RodneCislo = bufRodneCislo
                     ' This shared validity date applies to every tPamKmen touched during the
                     ' import. It is reset to Nothing after the loop.
-                    tKmen.Platnost = ImportMzdovychUdajov.ImpDatumMin
-                    tKmen.Platnost = ImportMzdovychUdajov.ImpDatumMin
+                    tKmen.Platnost = Me.ImpDatumMin
+                    tKmen.Platnost = Me.ImpDatumMin
 
                     ' Example: in "8051011234" the character at index 2 is "5", so the person is a
                     ' woman. A rodné číslo shorter than three characters or with a non-digit there
@@ -456,7 +456,7 @@ Partial Public Class ImportMzdovychUdajov
 
                     ' This is a shared validity date, like tKmen.Platnost. It is cleared after the
                     ' import.
-                    tPamPracovnyPomer.Platnost = ImportMzdovychUdajov.ImpDatumMin
+                    tPamPracovnyPomer.Platnost = Me.ImpDatumMin
 
                     'PlanovaciKalendar
                     Dim bufPlanovaciTemp As tPlanovacieKalendare

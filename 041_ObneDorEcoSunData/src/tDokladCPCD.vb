@@ -286,7 +286,7 @@ Public Class tDokladCPCD
 
   Public Function VytvorOBJD(ByVal AjPF As Boolean, ByVal NaSklad As tSklad) As tDokladODPFV
     Dim d As New tDokladODPFV(Uow)
-    d.VytvorObjednavku(Me, AjPF, NaSklad)
+    d.VytvorObjednavkuZPoloziek(Me, AjPF, NaSklad, Nothing)
     ' This commits the whole unit of work, including any pending changes to this document, not
     ' only the new order.
     Uow.CommitChanges()

@@ -90,7 +90,7 @@ Public Class tDokladOVPFD
 
     Public Overrides Function TypNorritec() As eTypNorritec
         ' A pro forma invoice is booked as a correction, an order as an advance.
-        Return If(Me.PF, eTypNorritec.Korekcia_Crd, eTypNorritec.Záloha_Crd)
+        Return If(Me.PF, eTypNorritec.PredfaktúryZáväzky, eTypNorritec.Žiadne)
     End Function
 
     Public Overrides Sub NaplnSaldoPodlaTypuDokladu()

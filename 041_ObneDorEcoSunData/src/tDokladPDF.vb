@@ -526,7 +526,7 @@ Public Class tDokladPDF
                 If ltDokladOPF.Kurz <> 0 Then
                     lItemPDFF.CmCenaDph =
                     Matematicke.Round2(lItemPDFF.CmSpoluDPH + (polozka.CmSpoluDPH * percPrePreddavkovu * kurzKoefficient), 2)
-                    DatoveFunkcieEcosun.VypocitajCenyZhora(lItemPDFF.CmCenaBezDph, lItemPDFF.CmCenaDph, lItemPDFF.DphSadzba, eCharakterCeny.Maloobchodná, eZaokruhlenie.AUCt)
+                    PrepoctyOasis.VypocitajCenyZhora(lItemPDFF.CmCenaBezDph, lItemPDFF.CmCenaDph, lItemPDFF.DphSadzba, eCharakterCeny.Maloobchodná, eZaokruhlenie.AUCt)
                 End If
 
                 If polozka.Katalog IsNot Nothing AndAlso polozka.Katalog.ColnySadzobnik IsNot Nothing Then
@@ -538,7 +538,7 @@ Public Class tDokladPDF
                         ' The proportional quantity goes into TagNum1 only when the global
                         ' setting asks for units on advances.
                         If Me.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.UplatnitMJvPF Then
-                            lItemPDFF.TagNum1 = Matematicke.Round2(polozka.Vydaj_mj * percPrePreddavkovu)
+                            lItemPDFF.TagNum1 = Matematicke.Round2(polozka.Vydaj_mj * percPrePreddavkovu, 2)
                             lItemPDFF.MJ = lItemPDFF.Uow.GetObjectByOid(Of tMJ)(polozka.MJ)
                         End If
                     End If
@@ -546,7 +546,7 @@ Public Class tDokladPDF
 
 
                 lItemPDFF.CenaDph = Matematicke.Round2(lItemPDFF.SpoluDPH + (polozka.SpoluDPH * percPrePreddavkovu), 2)
-                DatoveFunkcieEcosun.VypocitajCenyZhora(lItemPDFF.CenaBezDph, lItemPDFF.CenaDph, lItemPDFF.DphSadzba, eCharakterCeny.Maloobchodná, eZaokruhlenie.AUCt)
+                PrepoctyOasis.VypocitajCenyZhora(lItemPDFF.CenaBezDph, lItemPDFF.CenaDph, lItemPDFF.DphSadzba, eCharakterCeny.Maloobchodná, eZaokruhlenie.AUCt)
 
                 ' For domestic reverse charge on a received proforma, the net equals the gross
                 ' and no VAT is added.

@@ -648,7 +648,7 @@ Public Class tDokladValidator
 
             If doklad.Organizacia IsNot Nothing Then
                 'Pokiaľ je na tomto nastavené nieco (Zdola, Zhora, Zdola aj Zhora), tak sa toto nastavenie použije aj na doklady.
-                If doklad.Organizacia.DphVypocet <> eDphVypocetOP.VypoctoveTabulky Then
+                If doklad.Organizacia.DphVypocet <> eDphVypocetOP.Podľa_typu_dokladu Then
                     ' Marks that the organisation's VAT method applies, which suppresses the type
                     ' comparison further down.
                     lTypPrednastaveny3 = True

@@ -1708,7 +1708,7 @@ Public Class tDph
                         End If
 
                         lseit.ZakladPredOdpoctom += lRemZakladPreKrateny
-                        lseit.DphPredOdpoctom = DatoveFunkcieEcosun.DajDphZoZakladu(lseit.ZakladPredOdpoctom, lDphPercento)
+                        lseit.DphPredOdpoctom = DatoveFunkcieEcosun.DajDphZoZakladu(lseit.ZakladPredOdpoctom, lDphPercento, eZaokruhlenie.bez)
                         lseit.CelkomPredOdpoctom = lseit.ZakladPredOdpoctom + lseit.DphPredOdpoctom
 
                         ' A proportional deduction cuts the reported base. Example: base 100
@@ -1718,7 +1718,7 @@ Public Class tDph
                             lUmoznitKratenie = False
                         End If
                         lseit.ZakladVykaz += lRemZakladPreKrateny
-                        lseit.DphVykaz = DatoveFunkcieEcosun.DajDphZoZakladu(lseit.ZakladVykaz, lDphPercento)
+                        lseit.DphVykaz = DatoveFunkcieEcosun.DajDphZoZakladu(lseit.ZakladVykaz, lDphPercento, eZaokruhlenie.bez)
                         lseit.CelkomVykaz = lseit.ZakladVykaz + lseit.DphVykaz
 
                         ' Reported VAT is then taken from the document VAT, and the base
@@ -1743,10 +1743,10 @@ Public Class tDph
                                 lseit.DatumKV = DatumKV
                             End If
                             lseit.Zaklad += RemZaklad
-                            lseit.Dph = DatoveFunkcieEcosun.DajDphZoZakladu(lseit.Zaklad, lDphPercento)
+                            lseit.Dph = DatoveFunkcieEcosun.DajDphZoZakladu(lseit.Zaklad, lDphPercento, eZaokruhlenie.bez)
                             lseit.Celkom = lseit.Zaklad + lseit.Dph
                             lseit.CmZaklad += RemDph
-                            lseit.CmDph = DatoveFunkcieEcosun.DajDphZoZakladu(lseit.CmZaklad, lDphPercento)
+                            lseit.CmDph = DatoveFunkcieEcosun.DajDphZoZakladu(lseit.CmZaklad, lDphPercento, eZaokruhlenie.bez)
                             lseit.CmCelkom = lseit.CmZaklad + lseit.CmDph
                             If lKurzPreDPh <> Kurz Then
                                 lRemZakladPreKrateny = PrepoctyOasis.DajCenuZoZahranicnej(RemDph, lKurzPreDPh)
@@ -1756,7 +1756,7 @@ Public Class tDph
                             End If
                             'pri bežnom dph sa realizuje kratenie cez uhrady,kde je pomernyOdpocet ratanyv 
                             lseit.ZakladPredOdpoctom += lRemZakladPreKrateny
-                            lseit.DphPredOdpoctom = DatoveFunkcieEcosun.DajDphZoZakladu(lseit.ZakladPredOdpoctom, lDphPercento)
+                            lseit.DphPredOdpoctom = DatoveFunkcieEcosun.DajDphZoZakladu(lseit.ZakladPredOdpoctom, lDphPercento, eZaokruhlenie.bez)
                             lseit.CelkomPredOdpoctom = lseit.ZakladPredOdpoctom + lseit.DphPredOdpoctom
 
                             If polDph.PomernyOdpocet <> 0 Then
@@ -1765,7 +1765,7 @@ Public Class tDph
                                 lUmoznitKratenie = False
                             End If
                             lseit.ZakladVykaz += lRemZakladPreKrateny
-                            lseit.DphVykaz = DatoveFunkcieEcosun.DajDphZoZakladu(lseit.ZakladVykaz, lDphPercento)
+                            lseit.DphVykaz = DatoveFunkcieEcosun.DajDphZoZakladu(lseit.ZakladVykaz, lDphPercento, eZaokruhlenie.bez)
                             lseit.CelkomVykaz = lseit.ZakladVykaz + lseit.DphVykaz
                             If polDph.PomernyOdpocet <> 0 Then
                                 lseit.DphVykaz = Math.Round(lseit.Dph, 2) * (1 - polDph.PomernyOdpocet / 100)
@@ -1784,10 +1784,10 @@ Public Class tDph
                                 lseit.DatumKV = DatumKV
                             End If
                             lseit.Celkom += RemZaklad
-                            lseit.Dph = DatoveFunkcieEcosun.DajDphZCelku(lseit.Celkom, lDphPercento)
+                            lseit.Dph = DatoveFunkcieEcosun.DajDphZCelku(lseit.Celkom, lDphPercento, eZaokruhlenie.bez)
                             lseit.Zaklad = lseit.Celkom - lseit.Dph
                             lseit.CmCelkom += RemDph
-                            lseit.CmDph = DatoveFunkcieEcosun.DajDphZCelku(lseit.CmCelkom, lDphPercento)
+                            lseit.CmDph = DatoveFunkcieEcosun.DajDphZCelku(lseit.CmCelkom, lDphPercento, eZaokruhlenie.bez)
                             lseit.CmZaklad = lseit.CmCelkom - lseit.CmDph
                             If lKurzPreDPh <> Kurz Then
                                 lRemZakladPreKrateny = PrepoctyOasis.DajCenuZoZahranicnej(RemDph, lKurzPreDPh)
@@ -1797,7 +1797,7 @@ Public Class tDph
                             End If
                             lseit.CelkomPredOdpoctom += lRemZakladPreKrateny
                             'pri bežnom dph sa realizuje kratenie cez uhrady,kde je pomernyOdpocet ratanyv 
-                            lseit.DphPredOdpoctom = DatoveFunkcieEcosun.DajDphZCelku(lseit.CelkomPredOdpoctom, lDphPercento)
+                            lseit.DphPredOdpoctom = DatoveFunkcieEcosun.DajDphZCelku(lseit.CelkomPredOdpoctom, lDphPercento, eZaokruhlenie.bez)
                             lseit.ZakladPredOdpoctom = lseit.CelkomPredOdpoctom - lseit.DphPredOdpoctom
 
                             If polDph.PomernyOdpocet <> 0 Then
@@ -1811,7 +1811,7 @@ Public Class tDph
                                 ' Math.Round(value, 2) elsewhere rounds to even.
                                 lseit.DphVykaz = Math.Round(lseit.Dph, 2, MidpointRounding.AwayFromZero) * (1 - polDph.PomernyOdpocet / 100)
                             Else
-                                lseit.DphVykaz = DatoveFunkcieEcosun.DajDphZCelku(lseit.CelkomVykaz, lDphPercento)
+                                lseit.DphVykaz = DatoveFunkcieEcosun.DajDphZCelku(lseit.CelkomVykaz, lDphPercento, eZaokruhlenie.bez)
                             End If
                             lseit.ZakladVykaz = lseit.CelkomVykaz - lseit.DphVykaz
                             lseit.DphVykazKV = lseit.DphVykaz
@@ -1922,7 +1922,7 @@ Public Class tDph
                     lseitSD.DatumKV = DatumKV
                     lseitSD.Zaklad += lPol.ON2
 
-                    lseitSD.Dph = DatoveFunkcieEcosun.DajDphZoZakladu(lseitSD.Zaklad, lDphPercento)
+                    lseitSD.Dph = DatoveFunkcieEcosun.DajDphZoZakladu(lseitSD.Zaklad, lDphPercento, eZaokruhlenie.bez)
 
                     If lKurzPreDPh <> Kurz Then
                         lPomocnaVykaz = PrepoctyOasis.DajCenuZoZahranicnej(lseitSD.CmZaklad, lKurzPreDPh)
@@ -1932,14 +1932,14 @@ Public Class tDph
 
                     lseitSD.ZakladPredOdpoctom += lPomocnaVykaz
 
-                    lseitSD.DphPredOdpoctom = DatoveFunkcieEcosun.DajDphZoZakladu(lseitSD.ZakladPredOdpoctom, lDphPercento)
+                    lseitSD.DphPredOdpoctom = DatoveFunkcieEcosun.DajDphZoZakladu(lseitSD.ZakladPredOdpoctom, lDphPercento, eZaokruhlenie.bez)
                     ' A proportional deduction reduces the reported base the same way as for
                     ' normal lines.
                     If lPol.PomernyOdpocet <> 0 Then lPomocnaVykaz = lPomocnaVykaz - (lPomocnaVykaz / 100 * lPol.PomernyOdpocet)
                     lseitSD.ZakladVykaz += lPomocnaVykaz
 
 
-                    lseitSD.DphVykaz = DatoveFunkcieEcosun.DajDphZoZakladu(lseitSD.ZakladVykaz, lDphPercento)
+                    lseitSD.DphVykaz = DatoveFunkcieEcosun.DajDphZoZakladu(lseitSD.ZakladVykaz, lDphPercento, eZaokruhlenie.bez)
                     lseitSD.CelkomVykaz = lseitSD.ZakladVykaz + lseitSD.DphVykaz
                     If lPol.PomernyOdpocet <> 0 Then
                         lseitSD.DphVykaz = Math.Round(lseitSD.Dph, 2) * (1 - Pol.PomernyOdpocet / 100)

@@ -933,7 +933,7 @@ Public MustInherit Class tDphBase
     ''' </summary>
     Public Shared Function DajKoeficientHodnotu(hodnota As Decimal, uow As UnitOfWorkEcoSun, koeficient As Boolean) As Decimal
         Dim AplEco As AplikaciaDataEcosun = uow.AplikaciaDataEcoSun
-        Dim natEco As AplikaciaDataEcoSun.Nastavenia.NastaveniePodnikuEcoSun = AplEco.Nastavenia(AplEco)
+        Dim natEco As tNastaveniaEcoSunGlobalRocna = AplEco.Nastavenia(AplEco)
         Dim priebezny_koeficient As Decimal = natEco.KoeficientPriebezny
         ' The value changes only when the record is flagged and the interim coefficient lies
         ' strictly between 0 and 10. A coefficient of 0, a negative one or one of 10 and more
@@ -951,7 +951,7 @@ Public MustInherit Class tDphBase
     ''' </summary>
     Public Shared Function DajKoeficientHodnotuKV(hodnota As Decimal, uow As UnitOfWorkEcoSun, koeficient As Boolean) As Decimal
         Dim AplEco As AplikaciaDataEcosun = uow.AplikaciaDataEcoSun
-        Dim natEco As AplikaciaDataEcoSun.Nastavenia.NastaveniePodnikuEcoSun = AplEco.Nastavenia(AplEco)
+        Dim natEco As tNastaveniaEcoSunGlobalRocna = AplEco.Nastavenia(AplEco)
         Dim priebezny_koeficient As Decimal = natEco.KoeficientPriebezny
         Dim KoeficientUseknutNaStotiny As Boolean = natEco.KoeficientUseknutNaStotiny
         ' The range check is the same as in DajKoeficientHodnotu. Only the

@@ -138,7 +138,7 @@ Partial Public Class tKarta
 
         ' The enum's integer value becomes part of the field name. Example: AkaCena with value 3
         ' reads CenaDph3, or CenaDph3Neviazana for an unbound warehouse.
-        If dokladTyp.AkaCena > eAkaCenaTyp.NezadanaCena AndAlso dokladTyp.AkaCena < eAkaCenaTyp.Kalkulačná Then
+        If dokladTyp.AkaCena > eAkaCenaTyp.Podľa_vyd_miesta AndAlso dokladTyp.AkaCena < eAkaCenaTyp.Kalkulačná Then
             Dim nazovCeny As String
             If sDPH Then
                 nazovCeny = If(neviazana, "CenaDph" & CInt(dokladTyp.AkaCena).ToString & "Neviazana", "CenaDph" & CInt(dokladTyp.AkaCena).ToString)
@@ -463,7 +463,7 @@ Partial Public Class tKarta
 
     Public ReadOnly Property VyrobokCenaMaterial(Optional pocet As Decimal = 1) As Decimal
         Get
-            Dim lCena As Decimal = Komponenty.Where(Function(k) Not k.Rezijna).Sum(Function(k) k.DajCenuMaterialuNaDavku(pocet))
+            Dim lCena As Decimal = Komponenty.Where(Function(k) Not k.Rezijna).Sum(Function(k) k.Spolu(pocet))
             Return lCena
         End Get
     End Property

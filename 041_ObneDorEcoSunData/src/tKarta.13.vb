@@ -152,7 +152,7 @@ Partial Public Class tKarta
 		End Select
 	End Sub
 	Public Sub ClearUniqueSkladKatalog()
-		UniqueSkladKatalog = VratClearUniqueHodnotu(AplikaciaDataEcoSun)
+		UniqueSkladKatalog = DataSpolfunEcoSun.VratClearUniqueHodnotu(AplikaciaDataEcoSun)
 	End Sub
 
 	Public ReadOnly Property Prilohy As XPCollectionSun

@@ -175,7 +175,7 @@ Public Class tPohybCleneniePenaznyDennik
           PrijemVydaj = eJUprijmyVydavky.SocialnyFondNevykazovany
       End Select
       ' Runs after every column change, even when no Case matched.
-      CType(Me, XPBaseObject).EndEdit()
+      Me.EndEdit()
     End If
   End Sub
 

@@ -387,7 +387,7 @@ Public Class tPolFS
             End If
 
             Me.AktualizujCenyZFAnaZDL()
-            CType(Me, XPBaseObject).EndEdit()
+            Me.EndEdit()
         End If
 
         If propertyName = "Katalog" Then
@@ -432,7 +432,7 @@ Public Class tPolFS
 
                 If TypeOf (Me.DokladFS) Is tDokladVI Then
                     Me.SkladKarta.SomVI = True
-                    CType(Me, XPBaseObject).EndEdit()
+                    Me.EndEdit()
                 End If
             End If
 

@@ -598,7 +598,7 @@ Public Class tPrikazSC
         Dim kmSpolu As Decimal = 0
         Dim kmSpoluMesto As Decimal = 0
         Dim kmSpoluMimo As Decimal = 0
-        For Each sluzobnaCesta As tSluzobnaCesta In SluzobnaCesta
+        For Each sluzobnaCesta As tSluzobnaCesta In Me.SluzobnaCesta
             If Not sluzobnaCesta.SCVozidlo Is Nothing Then
                 If Not sluzobnaCesta.SCVozidlo.VozidloSluzobne And sluzobnaCesta.SCVozidlo.VozidloNahradaPocitat Then
                     Dim drvOid As Guid = sluzobnaCesta.SCVozidlo.VozidloDruh.Oid

@@ -1001,7 +1001,7 @@ Partial Public Class tSaldoPol
         End If
         ' Only payment lines (Predpis 0, type Úhrada or Všetky) of a foreign-currency saldo carry
         ' a KR line.
-        If Not (Saldo?.CudziaMena AndAlso Predpis = 0 AndAlso (Typ = eSaldoPolTyp.Úhrada Or Typ = eSaldoPolTyp.Všetky)) Then Return
+        If Not (Saldo?.CudziaMena AndAlso Predpis = 0 AndAlso Typ = eSaldoPolTyp.Úhrada) Then Return
         Dim RozdielUhrady = DajKrUhradu(PolozkaKR)
         ' Rounded to cents before the test. For example 0.004 becomes 0.00 and the KR line is
         ' removed, while -0.006 becomes -0.01 and the line is kept.

@@ -216,7 +216,7 @@ Public Class tDanovyUrad
                 VygenerujUcty()
                 ' Ends the pending edit of this object once the generated accounts and symbols are
                 ' assigned.
-                CType(Me, XPBaseObject).EndEdit()
+                Me.EndEdit()
             End If
         End If
     End Sub
