@@ -29,7 +29,7 @@ Partial Public MustInherit Class GeneratorDavky
         ' Counting runs the selection query; the foreach below enumerates it again.
         Pocet = ZoznamOid.Count.ToString
 
-        gdi.RaisePriebeh(PriebehText,, Pocet, -10, True, False)
+        gdi.RaisePriebeh(PriebehText, String.Empty, Pocet, -10, True, False)
         i = 0
         For Each Oid In ZoznamOid
             i += 1
@@ -41,14 +41,14 @@ Partial Public MustInherit Class GeneratorDavky
                 Exit For
             End If
 
-            gdi.RaisePriebeh($"{i}/{Pocet}",, , i, True, False)
+            gdi.RaisePriebeh($"{i}/{Pocet}", String.Empty, String.Empty, i, True, False)
 
             SpracujDoklad(Oid)
 
         Next
 
         SpracovanieNaKonci()
-        gdi.RaisePriebeh(, , , -3, False, False)
+        gdi.RaisePriebeh(String.Empty, String.Empty, String.Empty, -3, False, False)
 
         sb.AppendLine($"Bola vygenerovaná účtovná dávka.")
 

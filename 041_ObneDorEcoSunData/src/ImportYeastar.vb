@@ -324,7 +324,7 @@ Public Class ImportYeastar
                                     "WHERE datetime >= ? " & _
                                     "ORDER BY datetime ASC"
 
-                Dim data As SelectedData = uow.ExecuteQuery(sql, odDatumu)
+                Dim data As SelectedData = uow.ExecuteQuery(sql, New QueryParameterCollection(New OperandValue(odDatumu)))
 
                 For Each row As SelectStatementResultRow In data.ResultSet(0).Rows
 

@@ -423,7 +423,7 @@ Public Class tDokladVE
         Get
             Dim Img As System.Drawing.Image = Nothing
             Dim PayNordeVio As New PayNordeVio(AplikaciaDataEcoSun, AplikaciaDataEcoSun.Nastavenia.GlobalOasis.PouzitStarySposobPayNordeVio)
-            Dim Prikaz As New NordeVio.Platba
+            Dim Prikaz As New Global.ObneDor.Fw.Data.NordeVio.Platba
             Dim Mena As String = String.Empty
 
             If Organizacia Is Nothing Then Return Nothing

@@ -50,7 +50,7 @@ Public Class tDokladVIValidator
             ' Fails only when all of these hold: the type and movement type are set, the
             ' movement code is 255, RapidPS is on, and acceptance is still Nenastavene. A
             ' missing type or movement type passes.
-            If buse.Typ IsNot Nothing AndAlso buse.Typ.TypPohybu IsNot Nothing AndAlso buse.Typ.TypPohybu.Kod = 255 AndAlso buse.AplikaciaDataEcoSun.SpolocneAppData.RapidPS AndAlso buse.KontrolaPrevzatiaMaterialu = EnumKontrolaPrevzalMaterial.Nenastavene Then
+            If buse.Typ IsNot Nothing AndAlso buse.Typ.TypPohybu IsNot Nothing AndAlso buse.Typ.TypPohybu.Kod = 255 AndAlso buse.AplikaciaDataEcoSun.SpolocneAppData.RapidPS AndAlso buse.KontrolaPrevzatiaMaterialu = CType(0, EnumKontrolaPrevzalMaterial) Then
                 ' Message and severity are set again because a passing run clears them on this
                 ' same rule instance.
                 Sprava = "Kontrola prevzatia materiálu nie je zadaná!"

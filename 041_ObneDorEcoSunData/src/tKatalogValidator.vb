@@ -1249,7 +1249,7 @@ Public Class tKatalogValidator
         Sub New()
             MyBase.New()
 
-            Me.PropertyName = NameOf(tKatalog.JeON)
+            Me.PropertyName = NameOf(tKartaNeskladova.JeON)
         End Sub
 
         Public Overrides Sub NastavDefaultChybu()

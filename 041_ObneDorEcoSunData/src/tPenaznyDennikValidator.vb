@@ -163,7 +163,7 @@ Public Class tPenaznyDennikValidator
             End If
 
             ' All items of the same document must share this item's period.
-            If TypeOf Doklad Is tPenaznyDennik Then
+            If TypeOf BussinessObjekt Is tPenaznyDennik Then
 
                 Dim pozdoklad As tPenaznyDennik = DirectCast(BussinessObjekt, tPenaznyDennik)
                 For Each pol As tPenaznyDennik In pozdoklad.DennikDoklad.Polozky

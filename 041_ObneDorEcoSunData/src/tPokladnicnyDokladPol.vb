@@ -1261,13 +1261,13 @@ Public Class tPokladnicnyDokladPol
         Select Case lDphVypocet
             Case eDphVypocet.Zdola
                 If Not DphSadzba Is Nothing Then
-                    DajDPH = DatoveFunkcieEcosun.DajDphZoZakladu(CelkomPolBezDph, DphSadzba.Percento)
+                    DajDPH = DatoveFunkcieEcosun.DajDphZoZakladu(CelkomPolBezDph, DphSadzba.Percento, eZaokruhlenie.bez)
                 End If
             Case eDphVypocet.Nepočítať
                 DajDPH = CelkomPolDph() - CelkomPolBezDph()
             Case eDphVypocet.Zhora, eDphVypocet.ZdolaAjZhora
                 If Not DphSadzba Is Nothing Then
-                    DajDPH = DatoveFunkcieEcosun.DajDphZCelku(CelkomPolDph, DphSadzba.Percento)
+                    DajDPH = DatoveFunkcieEcosun.DajDphZCelku(CelkomPolDph, DphSadzba.Percento, eZaokruhlenie.bez)
                 End If
             Case eDphVypocet.ZachovanieCien
                 DajDPH = CelkomPolDph() - CelkomPolBezDph()

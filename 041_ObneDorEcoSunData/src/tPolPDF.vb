@@ -42,10 +42,10 @@ Public Class tPolPDF
   <XE.Association("polPDF-dokladPDF"), XmlMapper.XmlMapperKey(XmlMapper.eXmlMap.ID, "positions"), Prepojenie("", False, 0, True, True)>
   Public Property DokladPDF() As tDokladPDF
     Get
-      Return GetPropertyValue(Of tDokladPDF)()
+      Return GetPropertyValue(Of tDokladPDF)(NameOf(DokladPDF))
     End Get
     Set(ByVal value As tDokladPDF)
-      SetPropertyValue(Of tDokladPDF)(value)
+      SetPropertyValue(Of tDokladPDF)(NameOf(DokladPDF), value)
 
 
       ' Skipped while loading, so the typed fields keep their stored values. Assigning Nothing

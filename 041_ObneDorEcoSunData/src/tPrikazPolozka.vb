@@ -291,7 +291,7 @@ Public Class tPrikazPolozka
             ' The generator takes the global setting that chooses the older PAY by square
             ' encoding.
             Dim generator As New PayNordeVio(AplikaciaDataEcoSun, AplikaciaDataEcoSun.Nastavenia.GlobalOasis.PouzitStarySposobPayNordeVio)
-            Dim platba As New NordeVio.Platba
+            Dim platba As New Global.ObneDor.Fw.Data.NordeVio.Platba
             Dim kodMeny As String = String.Empty
             ' No target account means nothing to pay to, so no QR image is produced.
             If BankovyUcetKam Is Nothing Then Return Nothing
