@@ -710,7 +710,7 @@ Partial Public Class tKatalog
             If AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Lanrebex Then
                 Dim stdSadzba = AplikaciaDataEcoSun.Nastavenia.GlobalOasis.SpotrebnaDanSadzba
                 Dim oPrepocty As New PrepoctyOasis(AplikaciaDataEcoSun)
-                oPrepocty.PrepocitajSpotrebnuDanSadzbou(Me, stdSadzba)
+                oPrepocty.PrepocitajSpotrebnuDanSadzbou(Me, stdSadzba, False, False)
                 EndEdit()
             End If
         End If
