@@ -124,7 +124,7 @@ Partial Friend NotInheritable Class PeppolExportImport
         ' give 0.
         Return uhrady.
                    Where(Function(uhrada As tSaldoPol) uhrada.Typ = eSaldoPolTyp.Úhrada).
-                   Sum(Function(uhrada As tSaldoPol) If(jeDokladVCudzejMene, uhrada.CmSuma, uhrada.Suma))
+                   Sum(Function(uhrada As tSaldoPol) If(jeDokladVCudzejMene, uhrada.CmUhrada, uhrada.Uhrada))
     End Function
 
     Private Function DajPeppolDphUdaje(dph As tDph, kontext As PeppolCodeLists.PeppolDphKontext) As PeppolCodeLists.PeppolDphUdaje
