@@ -99,7 +99,7 @@ Partial Public Class AplikaciaDataEcosun
         Dim originalInfo As XPClassInfo = info
 
         While info IsNot Nothing
-            Dim members As ReadOnlyCollection(Of XPMemberInfo) = info.OwnMembers
+            Dim members As IList(Of XPMemberInfo) = info.OwnMembers
             ' OwnMembers is a ReadOnlyCollection, so the member is removed through its non-public
             ' Items list, which is the list the collection wraps. Levels that never held the field
             ' are left unchanged.

@@ -193,7 +193,7 @@ Public Class tDennikDoklad
 			' unflagged as well.
 			If (DokladVE IsNot Nothing AndAlso DokladVE.Typ?.Kod = "202-00") Or DokladVE.Typ?.Kod = "204-00" Then
 				For Each Uhrada In DokladVE.Uhrady
-					If Uhrada.DruhPlatidla <> eDruhPlatidla.Standard Then
+					If Uhrada.DruhPlatidla <> eDruhPlatidla.Hotovost Then
 						Uhrada.ZauctUhr = False
 					End If
 				Next
