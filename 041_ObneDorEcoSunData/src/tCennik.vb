@@ -64,7 +64,7 @@ Public Class tCennik
             Return _oznacX
         End Get
         Set(value As String)
-            SetPropertyValue(_oznacX, value)
+            SetPropertyValue(NameOf(OznacX), _oznacX, value)
         End Set
     End Property
 
@@ -77,7 +77,7 @@ Public Class tCennik
             Return _OznacVx
         End Get
         Set(value As String)
-            SetPropertyValue(_OznacVx, value)
+            SetPropertyValue(NameOf(OznacVx), _OznacVx, value)
         End Set
     End Property
 
@@ -87,7 +87,7 @@ Public Class tCennik
             Return _charakter
         End Get
         Set(value As eCharakterCennika)
-            SetPropertyValue(_charakter, value)
+            SetPropertyValue(NameOf(Charakter), _charakter, value)
         End Set
     End Property
 
@@ -97,7 +97,7 @@ Public Class tCennik
             Return _typ
         End Get
         Set(value As eTypCennika)
-            SetPropertyValue(_typ, value)
+            SetPropertyValue(NameOf(Typ), _typ, value)
         End Set
     End Property
 
@@ -107,7 +107,7 @@ Public Class tCennik
             Return _druhCeny
         End Get
         Set(value As eDruhCeny)
-            SetPropertyValue(_druhCeny, value)
+            SetPropertyValue(NameOf(DruhCeny), _druhCeny, value)
         End Set
     End Property
 
@@ -117,7 +117,7 @@ Public Class tCennik
             Return _platnost
         End Get
         Set(value As ePlatnost)
-            SetPropertyValue(_platnost, value)
+            SetPropertyValue(NameOf(Platnost), _platnost, value)
         End Set
     End Property
 
@@ -127,7 +127,7 @@ Public Class tCennik
             Return _datumOd
         End Get
         Set(value As DateTime)
-            SetPropertyValue(_datumOd, value)
+            SetPropertyValue(NameOf(DatumOd), _datumOd, value)
         End Set
     End Property
 
@@ -137,7 +137,7 @@ Public Class tCennik
             Return _datumDo
         End Get
         Set(value As DateTime)
-            SetPropertyValue(_datumDo, value)
+            SetPropertyValue(NameOf(DatumDo), _datumDo, value)
         End Set
     End Property
 
@@ -147,7 +147,7 @@ Public Class tCennik
             Return _nazov
         End Get
         Set(value As String)
-            SetPropertyValue(_nazov, value)
+            SetPropertyValue(NameOf(Nazov), _nazov, value)
         End Set
     End Property
 
@@ -157,7 +157,7 @@ Public Class tCennik
             Return _mena
         End Get
         Set(value As tMena)
-            SetPropertyValue(_mena, value)
+            SetPropertyValue(NameOf(Mena), _mena, value)
         End Set
     End Property
 
@@ -167,7 +167,7 @@ Public Class tCennik
             Return _lenPreEShop
         End Get
         Set(value As Boolean)
-            SetPropertyValue(_lenPreEShop, value)
+            SetPropertyValue(NameOf(LenPreEShop), _lenPreEShop, value)
         End Set
     End Property
 
@@ -177,7 +177,7 @@ Public Class tCennik
             Return _automatickyPrecenovat
         End Get
         Set(value As eCennikAutomatickyPrecenovat)
-            SetPropertyValue(_automatickyPrecenovat, value)
+            SetPropertyValue(NameOf(AutomatickyPrecenovat), _automatickyPrecenovat, value)
         End Set
     End Property
 
@@ -186,7 +186,7 @@ Public Class tCennik
             Return _platiPreCenu
         End Get
         Set(value As eHladina)
-            SetPropertyValue(_platiPreCenu, value)
+            SetPropertyValue(NameOf(PlatiPreCenu), _platiPreCenu, value)
         End Set
     End Property
 
@@ -202,7 +202,7 @@ Public Class tCennik
             Return _sklady
         End Get
         Set(value As String)
-            SetPropertyValue(_sklady, value)
+            SetPropertyValue(NameOf(Sklady), _sklady, value)
         End Set
     End Property
 
@@ -216,7 +216,7 @@ Public Class tCennik
         Set(value As String)
             ' Visual Basic names are case-insensitive, so _vfpInd_zaz is the same field as
             ' _vfpInd_Zaz.
-            SetPropertyValue(_vfpInd_zaz, value)
+            SetPropertyValue(NameOf(VfpInd_zaz), _vfpInd_zaz, value)
         End Set
     End Property
 
@@ -226,7 +226,7 @@ Public Class tCennik
             Return _nieZlavy
         End Get
         Set(value As Boolean)
-            SetPropertyValue(_nieZlavy, value)
+            SetPropertyValue(NameOf(NieZlavy), _nieZlavy, value)
         End Set
     End Property
 
@@ -236,7 +236,7 @@ Public Class tCennik
             Return _priznak1
         End Get
         Set(value As Boolean)
-            SetPropertyValue(_priznak1, value)
+            SetPropertyValue(NameOf(Priznak1), _priznak1, value)
         End Set
     End Property
 
@@ -246,7 +246,7 @@ Public Class tCennik
             Return _prioritnyPreTrvaleObj
         End Get
         Set(value As Boolean)
-            SetPropertyValue(_prioritnyPreTrvaleObj, value)
+            SetPropertyValue(NameOf(PrioritnyPreTrvaleObj), _prioritnyPreTrvaleObj, value)
         End Set
     End Property
 

@@ -343,7 +343,7 @@ Partial Public MustInherit Class tDoklad
                     ' If no column list is found, Nothing is passed as the column set.
                     Dim lZoznamStlpcov As tZoznamStlpcov = uow.FindObject(Of tZoznamStlpcov)(GlobalData.DajCriteriaZoznamuStlpcov(xPCollectionSun.ObjectClassInfo.ClassType.FullName, "Sablona", eDetailListy.tzObjekt, ""))
                     Using xpView As New XPCollectionSunSablona(xPCollectionSun, lZoznamStlpcov?.Stlpce)
-                        Call MailyMerge.DajTeloAPredmetSablony(oAplikaciaData, xpView, teloSpravy, teloPredmet, String.Empty, sablona, True, "Oasis")
+                        Call MailyMerge.DajTeloAPredmetSablony(oAplikaciaData, xpView, teloSpravy, teloPredmet, String.Empty, sablona, True, "Oasis", True)
                     End Using
                 End Using
             End If

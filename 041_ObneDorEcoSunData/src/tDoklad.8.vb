@@ -621,7 +621,7 @@ Partial Public MustInherit Class tDoklad
     ''' NezadanaCenovaHladina. The organization therefore has the last word.
     ''' </summary>
     Public Overrides Function DajCenovuHladinu() As Data.eAkaCenaTyp
-        If Me.DocasnaCenovaHladina <> Data.eAkaCenaTyp.NezadanaCenovaHladina Then
+        If Me.DocasnaCenovaHladina <> CType(0, Data.eAkaCenaTyp) Then
             Return Me.DocasnaCenovaHladina
 
         Else
@@ -631,12 +631,12 @@ Partial Public MustInherit Class tDoklad
             ret = AOnas.VydavatZaCenu
 
 
-            If Me.Typ IsNot Nothing AndAlso Me.Typ.AkaCena <> Data.eAkaCenaTyp.NezadanaCenovaHladina Then
+            If Me.Typ IsNot Nothing AndAlso Me.Typ.AkaCena <> CType(0, Data.eAkaCenaTyp) Then
                 ret = Me.Typ.AkaCena
             End If
 
             If Me.Organizacia IsNot Nothing Then
-                If Me.Organizacia.AkaCena <> Data.eAkaCenaTyp.NezadanaCenovaHladina Then
+                If Me.Organizacia.AkaCena <> CType(0, Data.eAkaCenaTyp) Then
                     ret = Me.Organizacia.AkaCena
                 End If
             End If

@@ -412,7 +412,7 @@ Optional pMusiSedietMnozstvo As Boolean = False
             If AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Pelvino AndAlso AplikaciaDataEcoSun.Nastavenia.GlobalOasis.Suvisiace AndAlso Not AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.NepouzivatSuvisiaceKarty _
             AndAlso polozka?.SkladKarta IsNot Nothing AndAlso polozka.SkladKarta.ObsahujeSuvisiace AndAlso polozka.SkladKarta.Komponenty.Count > 0 Then
                 For Each sucKomp As tKomponentar In polozka.SkladKarta.Komponenty
-                    Dim prvaPolozka = Polozky.Cast(Of tPolFS).Where(Function(p) p.SkladKarta?.Katalog?.OID = sucKomp?.SkladKartaSuv?.Katalog?.OID).Select(Function(p) p).FirstOrDefault
+                    Dim prvaPolozka = Polozky.Cast(Of tPolFS).Where(Function(p) p.SkladKarta?.Katalog?.OID = sucKomp?.Komponent?.Katalog?.OID).Select(Function(p) p).FirstOrDefault
                     If prvaPolozka IsNot Nothing Then
                         If TpohVydaj Then
                             ' A related component gets its per-unit quantity times the parent's

@@ -306,7 +306,7 @@ Partial Public Class tDokladPE
 						If lspoluhodnota = 0D Then
 							If lChecked Then
 								lMnozstvoPodlaVypoctu = 0D
-								pol.VypocetON = eVypocetON.Nedefinovany
+								pol.VypocetON = CType(0, eVypocetON)
 							Else
 								lMnozstvoPodlaVypoctu = lZostavaNaON
 								lChecked = True
@@ -318,7 +318,7 @@ Partial Public Class tDokladPE
 					If hodnotaRoznasanej <> 0D Then
 						pol.VypocetON = lVypocetOn
 					Else
-						pol.VypocetON = eVypocetON.Nedefinovany
+						pol.VypocetON = CType(0, eVypocetON)
 					End If
 					pol.ON1 += lMnozstvoPodlaVypoctu
 				End If

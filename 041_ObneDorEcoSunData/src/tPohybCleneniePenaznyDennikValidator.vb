@@ -184,7 +184,7 @@ Public Class tPohybCleneniePenaznyDennikValidator
             ' An unchanged object passes without any check.
             If Not uo.MaZmeny Then Return True
 
-            If uo.StlpecPohybu = eJUpohyb.eZiadne Then
+            If uo.StlpecPohybu = CType(0, eJUpohyb) Then
                 MyBase.Sprava = "Stĺpec pohybu musí byť vyplnený"
                 MyBase.TypChyby = DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical
                 Return False
