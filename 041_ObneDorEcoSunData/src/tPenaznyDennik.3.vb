@@ -558,11 +558,11 @@ Partial Public Class tPenaznyDennik
 
         If hladina = eHladinaDPH.Nulová Then
             If plnenie Is Nothing Then
-                plnenie = If(DennikDoklad.Predaj, DennikDoklad.AgendaDennik.DphPlnenieNulovaVydaj, DennikDoklad.AgendaDennik.DphPlnenieNulovaPrijem)
+                plnenie = If(DennikDoklad.PV = ePoklPohyb.Výdaj, DennikDoklad.AgendaDennik.DphPlnenieNulovaVydaj, DennikDoklad.AgendaDennik.DphPlnenieNulovaPrijem)
             End If
         Else
             If plnenie Is Nothing Then
-                plnenie = If(DennikDoklad.Predaj, DennikDoklad.AgendaDennik.DphPlnenieVydaj, DennikDoklad.AgendaDennik.DphPlneniePrijem)
+                plnenie = If(DennikDoklad.PV = ePoklPohyb.Výdaj, DennikDoklad.AgendaDennik.DphPlnenieVydaj, DennikDoklad.AgendaDennik.DphPlneniePrijem)
             End If
         End If
 

@@ -94,7 +94,7 @@ Partial Public MustInherit Class tPol
                         ' taken.
                         If lPrijem <> pocetGenerovanehoObalu.Value Then
                             prekvapenie = True
-                        ElseIf dokladVE IsNot Nothing AndAlso dokladVE.PaletySSCC.Any(Function(paleta) paleta.ObalPolozka Is polObalu) Then
+                        ElseIf dokladVE IsNot Nothing AndAlso dokladVE.PaletySSCC.Any(Function(paleta) paleta.ZdrojObalPolozka Is polObalu) Then
                             prekvapenie = True
                         End If
                     Else
