@@ -61,7 +61,7 @@ Partial Public Class PrepoctyOasis
                 If Not zmluva.AplikaciaDataEcoSun.SpolocneAppDataEcoSun.ElveNix Then
                     ' Matches on the month number alone, across all invoices found for this
                     ' contract.
-                    If FaktuyZMSY.Count > 0 AndAlso FaktuyZMSY.Any(Function(x) x.OwQ.Month = owQ.Month) Then
+                    If FaktuyZMSY.Count > 0 AndAlso FaktuyZMSY.Any(Function(x) x.Datum.Month = owQ.Month) Then
                         sb.AppendLine(String.Format("Zmluva {0} už má faktúru za mesiac {1}", zmluva.Cislo, owQ.Month))
                         Continue For
                     End If
@@ -119,7 +119,7 @@ Partial Public Class PrepoctyOasis
                 End If
             End If
 
-            Dim preneserePrac As Boolean? = eou(zmluva, zmluva_orig)
+            Dim preneserePrac As Boolean? = JeDostupnePocita(zmluva, zmluva_orig)
 
             ' A Nothing result from eou counts as approval to generate.
             If preneserePrac.GetValueOrDefault(True) Then
