@@ -292,7 +292,7 @@ Partial Public MustInherit Class tDokladFS
         t.AppendLine(New String("-"c, pPocetZnakov))
 
         For Each polozka As tPolFS In Polozky
-            t.AppendLine(polozka.PolozkaToString_Velneza())
+            t.AppendLine(polozka.PolozkaToString_Hydros())
         Next
 
         t.AppendLine()
