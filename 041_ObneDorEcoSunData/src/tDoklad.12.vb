@@ -341,7 +341,7 @@ Partial Public MustInherit Class tDoklad
 
                 Using uow As New UnitOfWorkSun(oAplikaciaData)
                     ' If no column list is found, Nothing is passed as the column set.
-                    Dim lZoznamStlpcov As tZoznamStlpcov = uow.FindObject(Of tZoznamStlpcov)(GlobalData.DajCriteriaZoznamuStlpcov(xPCollectionSun.ObjectClassInfo.ClassType.FullName, "Sablona", eDetailListy.tzObjekt, ""))
+                    Dim lZoznamStlpcov As tZoznamStlpcov = uow.FindObject(Of tZoznamStlpcov)(GlobalData.DajCriteriaZoznamuStlpcov(xPCollectionSun.ObjectClassInfo.ClassType.FullName, "Sablona", TableBaseSun.enumDefaultStlpceVztah.Zakladne, ""))
                     Using xpView As New XPCollectionSunSablona(xPCollectionSun, lZoznamStlpcov?.Stlpce)
                         Call MailyMerge.DajTeloAPredmetSablony(oAplikaciaData, xpView, teloSpravy, teloPredmet, String.Empty, sablona, True, "Oasis", True)
                     End Using
