@@ -50,6 +50,14 @@ namespace Saxon.Api
                 transform.Load(reader, settings, resolver);
             return new XsltExecutable(transform);
         }
+
+        /// <summary>Compiles the stylesheet at the URI; relative references in it resolve against that URI.</summary>
+        public XsltExecutable Compile(Uri uri)
+        {
+            BaseUri = uri;
+            using (var input = uri.IsFile ? File.OpenRead(uri.LocalPath) : (Stream)new XmlUrlResolver().GetEntity(uri, null, typeof(Stream)))
+                return Compile(input);
+        }
     }
 
     public class XsltExecutable
@@ -65,11 +73,29 @@ namespace Saxon.Api
         internal XsltTransformer(XsltExecutable executable) { _executable = executable; }
         public XdmNode InitialContextNode { get; set; }
 
+        /// <summary>Reads the source document from the stream (base URI for its relative references) as the initial context node.</summary>
+        public void SetInputStream(Stream input, Uri baseUri)
+        {
+            using (var reader = XmlReader.Create(input, new XmlReaderSettings { DtdProcessing = DtdProcessing.Prohibit, XmlResolver = null }, baseUri?.ToString()))
+                InitialContextNode = new XdmNode(new XPathDocument(reader));
+        }
+
         /// <summary>Runs the stylesheet over the initial context node and writes the result to the destination.</summary>
-        public void Run(Serializer destination)
+        public void Run(XmlDestination destination)
         {
             if (InitialContextNode == null) throw new InvalidOperationException("No initial context node has been supplied");
-            using (var writer = XmlWriter.Create(destination.Output, new XmlWriterSettings { CloseOutput = false, Encoding = new System.Text.UTF8Encoding(false) }))
+            var serializer = (Serializer)destination;
+            XmlWriterSettings settings;
+            if (serializer.Properties.Count == 0)
+                settings = new XmlWriterSettings { CloseOutput = false, Encoding = new System.Text.UTF8Encoding(false) };
+            else
+            {
+                // Output properties set on the serializer: the stylesheet's xsl:output (method html/xml/text) with the indent asked for.
+                settings = _executable.Transform.OutputSettings.Clone();
+                settings.CloseOutput = false;
+                if (serializer.Properties.TryGetValue(Serializer.INDENT.ClarkName, out var indent)) settings.Indent = indent == "yes";
+            }
+            using (var writer = XmlWriter.Create(destination.Output, settings))
                 _executable.Transform.Transform(InitialContextNode.Document, null, writer);
         }
     }
@@ -91,10 +117,32 @@ namespace Saxon.Api
         public override string ToString() => OuterXml;
     }
 
-    /// <summary>Destination that writes the result as XML to a stream.</summary>
-    public class Serializer
+    /// <summary>Where a transformation's result goes.</summary>
+    public abstract class XmlDestination
     {
-        internal readonly Stream Output;
+        internal Stream Output;
+    }
+
+    /// <summary>A qualified name (namespace URI + local name), as serialization parameters are named.</summary>
+    public sealed class QName
+    {
+        public string Uri { get; }
+        public string LocalName { get; }
+        public QName(string uri, string localName) { Uri = uri ?? ""; LocalName = localName; }
+        public QName(string localName) : this("", localName) { }
+        public string ClarkName => Uri.Length == 0 ? LocalName : "{" + Uri + "}" + LocalName;
+        public override string ToString() => ClarkName;
+    }
+
+    /// <summary>Destination that writes the result as XML to a stream.</summary>
+    public class Serializer : XmlDestination
+    {
+        public static readonly QName METHOD = new QName("method");
+        public static readonly QName INDENT = new QName("indent");
+        internal readonly Dictionary<string, string> Properties = new Dictionary<string, string>();
         internal Serializer(Stream output) { Output = output; }
+
+        /// <summary>Sets a serialization parameter (e.g. METHOD "html", INDENT "yes").</summary>
+        public void SetOutputProperty(QName name, string value) { Properties[name.ClarkName] = value; }
     }
 }
