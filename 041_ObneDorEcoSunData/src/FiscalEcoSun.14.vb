@@ -45,11 +45,11 @@ Partial Public Class FiscalEcoSun
                     Dim Obrat = Paragon.ZakaznickaKarta.VratZakaznickaKartaObrat(Paragon.ZakaznickaKarta.ObratovaZlavaPocetDni)
                     ' Remaining intro points after the original's credit is taken back, e.g.
                     ' turnover 120.0 minus credited 20.0 prints 100.0.
-                    ZvysokKredit = Obrat - PohybyKarty.Sum(Function(poh) (poh.Pripisane))
+                    ZvysokKredit = Obrat - PohybyKarty.Sum(Function(poh) (poh.Obrat))
                     Paragon.ZakaznickaKartaUstrizok.Poznamka &= $"{FormatTextCore("  úvodné body", ZvysokKredit.ToStringInvariant(1, 1), PocetZnakovNaRiadok())}{vbCrLf}"
                 Else
                     NarokKredit = Paragon.ZakaznickaKarta.VratZakaznickaKartaNarok(Paragon.Oid)
-                    ZvysokKredit = NarokKredit - PohybyKarty.Sum(Function(poh) (poh.Pripisane))
+                    ZvysokKredit = NarokKredit - PohybyKarty.Sum(Function(poh) (poh.Suma))
                     Paragon.ZakaznickaKartaUstrizok.Poznamka &= $"{FormatTextCore("  kredit", ZvysokKredit.ToStringInvariant(2, 2), PocetZnakovNaRiadok())}{vbCrLf}"
                 End If
             End If
