@@ -524,7 +524,7 @@ Partial Public Class DataSpolfunEcoSun
             If Not (PredpisPohladavky AndAlso Not predpis.ManualneZadane AndAlso
                     predpis.Uhrada = 0 AndAlso predpis.CmUhrada = 0 AndAlso
                     predpis.OidZdroj = Saldo.OidZdroj AndAlso predpis.Tabulka = Saldo.Tabulka AndAlso
-               predpis.FormaUhrady = eTypUcteniaPlatidla.Prepocitat_podla_kurzu) OrElse predpis.Poznamka <> predpis.DruhPlatidla.ToString Then
+               predpis.FormaUhrady = eFormaUhrady.PP) OrElse predpis.Poznamka <> predpis.DruhPlatidla.ToString Then
                 Throw New ChangeForbidden(Saldo, "Saldo obsahuje ručne doplnený alebo nerozpoznaný predpis. Automatická oprava ani prenos ho nesmú prepísať.")
             End If
         Next

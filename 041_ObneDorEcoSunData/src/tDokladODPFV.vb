@@ -880,7 +880,7 @@ Public Class tDokladODPFV
 			Dim resQR As System.Drawing.Image = Nothing
 
 			Dim GeneratorPayBySquure As New PayNordeVio(AplikaciaDataEcoSun, AplikaciaDataEcoSun.Nastavenia.GlobalOasis.PouzitStarySposobPayNordeVio)
-			Dim lPlatba As New NordeVio.Platba
+			Dim lPlatba As New Global.ObneDor.Fw.Data.NordeVio.Platba
 			Dim popisMeny As String = String.Empty
 
 			' No image is produced without an organization or own bank account, or when nothing

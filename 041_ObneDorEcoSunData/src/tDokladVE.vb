@@ -1528,7 +1528,7 @@ Public Class tDokladVE
         If HotovostnaUhrada Then
             Polozka.PohybClenenie = Nothing
         Else
-            Polozka.PohybClenenie = Uow.Query(Of tPohybCleneniePenaznyDennik)().Where(Function(p) p.PrijemVydaj = eNeskladovyPohybStav.Storno855).FirstOrDefault()
+            Polozka.PohybClenenie = Uow.Query(Of tPohybCleneniePenaznyDennik)().Where(Function(p) p.PrijemVydaj = eJUprijmyVydavky.PriebeznaPolozka).FirstOrDefault()
         End If
 
         Polozka.ZakladZakladna = Me.ZakladZakladna

@@ -659,7 +659,7 @@ Public Class tPenaznyDennikDokladValidator
                 For Each pol As tPenaznyDennik In objektModu.Polozky
                     ' An item matches when it is a simplified document, its VAT claim is
                     ' NEZARADENE, and at least one of the three base amounts is positive.
-                    If pol.ZjednodusenyDoklad AndAlso pol.UplatnenieDPH = eDPHKrat.NEZARADENE AndAlso (pol.ZakladZakladna > 0 Or pol.ZakladZnizena > 0 Or pol.ZakladZnizena2 > 0) Then
+                    If pol.ZjednodusenyDoklad AndAlso pol.UplatnenieDPH = eJuUplatnenieDPH.Uplatniť AndAlso (pol.ZakladZakladna > 0 Or pol.ZakladZnizena > 0 Or pol.ZakladZnizena2 > 0) Then
                         vydajVyssi400 = True
                         Exit For
                     End If
