@@ -56,11 +56,10 @@ Partial Friend NotInheritable Class PeppolExportImport
             ' means open-ended.
             sadzba = New XPQuery(Of tDphSadzba)(nastavenie.Uow).ToList().
                 FirstOrDefault(Function(x) x.Percento = percento AndAlso
-                                            x.Kategoria = tDphSadzba.Kategorie.S AndAlso
-                                            x.Typ = tDphSadzba.SadzbaTypes.SadzbaDPH AndAlso
+                                            x.TypDph <> eDphTyp.Nulová AndAlso
                                             x.PlatnostOd.Date <= datum.Date AndAlso
-                                            (x.PlatnostDo Is Nothing OrElse
-                                             x.PlatnostDo.Value.Date >= datum.Date))
+                                            (x.PlatnostDo = Nothing OrElse
+                                             x.PlatnostDo.Date >= datum.Date))
         End If
         If sadzba Is Nothing Then
             logAThrowEx($"Pre DPH kategóriu '{kategoria}' a sadzbu {percento} % nie je k {datum:d} platná sadzba. Doplňte ju v číselníku sadzieb DPH.")
@@ -154,8 +153,8 @@ Partial Friend NotInheritable Class PeppolExportImport
             Dim percento As Decimal = DajPrijateDesatinneCislo(tax.TaxCategory.P169_BT119_Percent, "BT-119", True)
 
             Dim polozkyKategorie As List(Of tPol) = kontext.Polozky.Where(
-                Function(x) x.Value = kategoria AndAlso x.Key.Dph <> 0 AndAlso
-                            Nastroje.sa_rovnaju_desatinne_cisla(100 * x.Key.Dph / x.Key.Zaklad, percento)).Select(
+                Function(x) x.Value = kategoria AndAlso x.Key.SpoluDPH <> x.Key.SpoluBezDPH AndAlso
+                            x.Key.DphSadzba.Percento = percento).Select(
                 Function(x) x.Key).ToList()
 
             ' The sort ends on Oid, so the order is deterministic and the same line always

@@ -36,7 +36,7 @@ Partial Friend NotInheritable Class PeppolExportImport
     ' Multiplier applied to stored totals, line amounts and quantities. It makes credit note
     ' amounts positive in the export, and leaves invoice amounts unchanged.
     Dim znamienkoSumOriginalu = If(isDobropis, -1D, 1D)
-    Dim jePreddavkovaFA = FA.Typ.TypPohybu.Kod = eTypPohybu.PreddavkovaFaVydana
+    Dim jePreddavkovaFA = TypeOf FA Is tDokladPDFV
 
     Dim zdrojovaPreddavkovaFA = If(jePreddavkovaFA, TryCast(FA, tDokladPDFV), Nothing)
     Dim zdrojovaPreddavkovaFAOPF = If(jePreddavkovaFA, DajPeppolZdrojPreddavkovejFaktury(zdrojovaPreddavkovaFA), Nothing)
@@ -75,7 +75,7 @@ Partial Friend NotInheritable Class PeppolExportImport
     ' A single foreign-currency line clears both the supplier VAT ID (BT-31) and the buyer VAT
     ' ID (BT-48) further down.
     Dim imaMenu = _polozky.Any(AddressOf JeCudzomennaPolozka)
-    Dim peppolDoc As PeppolBis3Document = If(isDobropis, New PeppolBis3CreditNote(Parametre), New PeppolBis3Invoice(Parametre))
+    Dim peppolDoc As PeppolBis3Document = If(isDobropis, DirectCast(New PeppolBis3CreditNote(Parametre), PeppolBis3Document), New PeppolBis3Invoice(Parametre))
 
     ' ID faktury
     peppolDoc.P001_BT1_ID = FA.CisloFa.ToString
@@ -435,7 +435,7 @@ Partial Friend NotInheritable Class PeppolExportImport
 #Region "Súčty dokladu"
 
     ' BT-106 is the sum of the regular lines' amounts with the credit note sign already applied.
-    Dim zakladFaPred = _polozky.Sum(AddressOf DajPeppolSumuLiniePosunutuZnamienkom)
+    Dim zakladFaPred = _polozky.Sum(Function(pol) If(cudzoMenovaFaktura, pol.CmSpoluBezDPH, pol.SpoluBezDPH) * znamienkoSumOriginalu)
     Dim slevyNadokladomSpolu = slevyNaDokladeRozpis.
       Where(Function(x) x.Suma < 0).
       Sum(Function(x) Math.Abs(x.Suma))
