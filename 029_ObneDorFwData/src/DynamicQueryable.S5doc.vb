@@ -15,6 +15,11 @@ Namespace Global.ObneDor.Fw.Base.System.Linq.Dynamic
         End Function
 
         <Extension>
+        Public Function Aggregate(Of T)(source As IQueryable(Of T), [function] As String, member As String) As Object
+            Return Global.System.Linq.Dynamic.Core.DynamicQueryableExtensions.Aggregate(source, [function], member)
+        End Function
+
+        <Extension>
         Public Function Aggregate(Of T)(source As IEnumerable(Of T), [function] As String, member As String) As Object
             Return Global.System.Linq.Dynamic.Core.DynamicQueryableExtensions.Aggregate(Global.System.Linq.Queryable.AsQueryable(source), [function], member)
         End Function
