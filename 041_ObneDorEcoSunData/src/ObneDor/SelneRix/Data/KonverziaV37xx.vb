@@ -373,7 +373,7 @@ Public Class KonverziaV3760
       ' written.
       rec = DirectCast(oAplikaciaData, AplikaciaDataSelnerix).Nastavenia.Global
       If rec.NovyVzhladVTZ Then
-        rec.TypVzhladuVTZ = eTypVzhladuVTZ.porovnanie
+        rec.TypVzhladuVTZ = enumTypVzhladuVTZ.verzia3
         rec.SaveAndCommit()
       End If
       Return True
