@@ -426,7 +426,7 @@ Partial Public Class PrepoctyOasis
         uowPrepocet = New UnitOfWorkEcoSun(oAplikaciaData)
 
         Dim Qsalda = New XPQuery(Of tSaldo)(uow)
-        Dim listNorritecOids = From norritec In Qsalda Where norritec.TypPlatby = eTypPlatby.Poslane Select norritec.Oid
+        Dim listNorritecOids = From norritec In Qsalda Where norritec.TypPlatby = eTypPlatbySaldo.Výdaj Select norritec.Oid
 
         RaiseEvent Priebeh("Aktualizácia norritec úhrad poslane na úhradu", String.Empty, listNorritecOids.Count.ToString, -10, True, False)
 

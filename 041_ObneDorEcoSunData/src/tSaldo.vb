@@ -2409,7 +2409,7 @@ Public Class tSaldo
         ' OidPracPomeru holds this saldo's Oid. Their Ciastka counts as sent.
         Dim tmpPrikazy = (
                     From p In New XPQuery(Of tPrikazPolozka)(Uow)
-                    Where p.PrikazHlavicka.eOdkialZapis = eOdkialZapis.Norritec And
+                    Where p.PrikazHlavicka.eOdkialZapis = eTypOdkialHbZapis.Oasis And
                           p.OidPracPomeru = Me.Oid
                     Select New PoslaneTmp() With {.Prikaz = p.Ciastka, .Datum = p.Datum}).ToList
 
