@@ -2,4 +2,5 @@
 ' one; each member's number is the code its name carries.
 Public Enum eTypPohybu
     VyhradnyZakaznik_114 = 114
+    Interny = 425 ' DataSpolfunSelneRix (orders, tDokladOPF): code 425 "Interné objednávky došlé", the only internal order code in DatoveFunkcieEcosun.9
 End Enum

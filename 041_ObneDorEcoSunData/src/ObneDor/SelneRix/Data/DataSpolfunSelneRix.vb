@@ -287,7 +287,7 @@ Namespace Global.ObneDor.EcoSun.Data
                 If Not ADE.Nastavenia.UzivatelOasis.ZmenaPredajneCeny Then Exit For
                 ' Exit For ends the whole scan at the first such item. Items after it are not
                 ' examined or marked. The same applies when the setting above is off.
-                If p.SkladKarta?.Katalog?.Cislo?.Equals(".") OrElse p.SkladKarta?.Sklad Is Nothing OrElse p.SkladKarta?.Katalog?.Charakter = eCharakterKarty.Kusovnik OrElse p.SkladKarta?.Katalog?.Charakter = eCharakterKarty.Neskladová Then Exit For
+                If p.SkladKarta?.Katalog?.Cislo?.Equals(".") OrElse p.SkladKarta?.Sklad Is Nothing OrElse p.SkladKarta?.MaKomponenty OrElse p.SkladKarta?.Katalog?.Charakter = eCharakterKarty.Neskladová Then Exit For
                 Dim CenaMJBezDphNakupuNaKtoruSaSporovaloOk As Decimal = 0
                 Dim CenaPoIDokladu As Decimal = p.CenaBezDph
                 ' For the MJ unit type, the unit price replaces the price without VAT. It is then
