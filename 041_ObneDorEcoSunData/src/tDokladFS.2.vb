@@ -75,7 +75,7 @@ Partial Public MustInherit Class tDokladFS
                 ' When exactly one account is set up for this payment kind, it is used. Otherwise
                 ' the first one whose Zauctovanie matches the payment account is taken, and
                 ' FirstOrDefault leaves Ucet as Nothing if none match.
-                KontaciaUhrad.Ucet = If(ListUcetGrupa.Count = 1, ListUcetGrupa(0), ListUcetGrupa.FirstOrDefault(Function(ucet) ucet.Zauctovanie = GrupaDruhov.Key.Ucet.Zauctovanie))
+                KontaciaUhrad.Ucet = If(ListUcetGrupa.Count = 1, ListUcetGrupa(0), ListUcetGrupa.FirstOrDefault(Function(ucet) ucet.Ucet = GrupaDruhov.Key.Ucet.Ucet))
                 KontaciaUhrad.HS = DajHS(KontaciaUhrad.Ucet, HS)
                 KontaciaUhrad.Poznamka = EnumHelper.GetDescription(GrupaDruhov.Key.DruhPlatidla)
                 KontaciaUhrad.MaDat = SumUhrada
