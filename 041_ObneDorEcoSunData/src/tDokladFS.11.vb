@@ -381,8 +381,8 @@ Partial Public MustInherit Class tDokladFS
         ' contains the text. String.Contains is case-sensitive. The result is 0 when nothing
         ' matches.
         Dim sumPol As Decimal = (From pol In Polozky.OfType(Of tPolFS)().Where(
-                Function(pol) pol.Rabat_NAZOV IsNot Nothing _
-                          AndAlso pol.Rabat_NAZOV.Contains(pNazovPolozky)
+                Function(pol) pol.Nazov IsNot Nothing _
+                          AndAlso pol.Nazov.Contains(pNazovPolozky)
                  ) Select pol).Sum(Function(x) x.CenaDph)
         Return sumPol
     End Function
