@@ -37,7 +37,7 @@ Public Class KonverziaV3138
 
             ' The call's outcome is not checked, so this step reports True whatever the call
             ' did.
-            Call SHOP_SERVIS_OpravitZakladDph(oAplikaciaData, Nothing)        'pre dohodu nastaveni konkret roka a DPH. Takze Nothing
+            Call DatoveFunkcieEcosun.SHOP_SERVIS_OpravitZakladDph(oAplikaciaData, Nothing)        'pre dohodu nastaveni konkret roka a DPH. Takze Nothing
 
             Return True
         End Function
