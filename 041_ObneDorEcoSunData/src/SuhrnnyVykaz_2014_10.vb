@@ -21,7 +21,7 @@ Public Class SuhrnnyVykaz_2014_10
     ' DatumOd..DatumDo, both ends inclusive by day. TO01 maps to TrojstrannýObchod, VEU01 and
     ' VEU07 map to Služby, and every other supply code maps to Tovary.
     Dim dw = From dph In New XPQuery(Of tDph)(uow)
-    Where dph.Organizacia = Vykaz.Organizacia And dph.DatumVykaz.Date >= Vykaz.DatumOd.Date And dph.DatumVykaz.Date <= Vykaz.DatumDo.Date And dph.KodSV <> 0
+    Where (Vykaz.Organizacia Is Nothing Or dph.Organizacia Is Vykaz.Organizacia) And dph.DatumVykaz.Date >= Vykaz.DatumOd.Date And dph.DatumVykaz.Date <= Vykaz.DatumDo.Date And dph.KodSV <> 0
     Select dph.Organizacia, dph.CisloDokladu, dph.DphPlnenie.Kod, dph.DatumVykaz, dph.ZakladVykaz, dph.Oid, dph.KodSV, dph.ICDPH, kodSV1 = If(dph.DphPlnenie.Kod = "TO01", eSuhrnnyVykazKod.TrojstrannýObchod,
       If(dph.DphPlnenie.Kod = "VEU01" Or dph.DphPlnenie.Kod = "VEU07", eSuhrnnyVykazKod.Služby, eSuhrnnyVykazKod.Tovary))
 
