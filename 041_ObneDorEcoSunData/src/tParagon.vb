@@ -1853,6 +1853,8 @@ Public Class tParagon
 		Oasis = 2
 		<Description("FiskalPro")>
 		FiskalPro = 10
+		' Read by 021's analytics (receipts of this origin left out); no receipt here has it: the value matches none.
+		eNeuhrdzujPoloz = -1
 	End Enum
 
 	Public Enum eTypHlavicky As Integer
