@@ -44,10 +44,16 @@ namespace DevExpress.Xpo.Metadata
                 if (classes.TryGetValue(classType, out ci)) return ci;
                 ci = new ReflectionClassInfo(classType, this);
                 classes[classType] = ci;
-                ((ReflectionClassInfo)ci).Init();
+                // Classes that refer to each other: a reference to a class still being set up has no key yet, so its
+                // column is added once the outermost set-up is done.
+                if (initPending == null) initPending = new List<ReflectionClassInfo>();
+                initPending.Add((ReflectionClassInfo)ci); initDepth++;
+                try { ((ReflectionClassInfo)ci).Init(); } finally { initDepth--; }
+                if (initDepth == 0) { var l = initPending; initPending = null; foreach (var c in l) c.AddMissingReferenceColumns(); }
                 return ci;
             }
         }
+        int initDepth; List<ReflectionClassInfo> initPending;
         public ICollection<XPClassInfo> Classes => classes.Values.ToList();
         public void CollectClassInfos(params Assembly[] assemblies)
         {
@@ -254,6 +260,16 @@ namespace DevExpress.Xpo.Metadata
                     for (var b = PersistentBaseClass; b != null && string.Equals(b.TableName, TableName, StringComparison.OrdinalIgnoreCase); b = b.PersistentBaseClass) b.EnsureObjectTypeField();
                 }
                 else if (ParentTableDescendants(type).Any()) EnsureObjectTypeField();
+            }
+        }
+        internal void AddMissingReferenceColumns()
+        {
+            if (Table == null) return;
+            foreach (var m in OwnMembers.Where(x => x.IsPersistent && x.ReferenceType != null))
+            {
+                if (Table.GetColumn(m.MappingField) != null) continue;
+                var c = m.MakeColumn(); if (c == null) continue;
+                Table.Columns.Add(c); Table.Indexes.Add(new DBIndex(new[] { c.Name }, false));
             }
         }
         void BuildTable()

@@ -37,9 +37,21 @@ namespace DevExpress.Xpo
         XPClassInfo classInfo;
 
         protected PersistentBase() : this(XpoDefault.Session) { }
+        static readonly System.Collections.Concurrent.ConcurrentDictionary<Type, System.Reflection.FieldInfo[]> delayedFields = new System.Collections.Concurrent.ConcurrentDictionary<Type, System.Reflection.FieldInfo[]>();
+        static System.Reflection.FieldInfo[] DelayedFields(Type type)
+        {
+            var l = new List<System.Reflection.FieldInfo>();
+            for (var t = type; t != null && t != typeof(PersistentBase); t = t.BaseType)
+                foreach (var f in t.GetFields(System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.Public | System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.DeclaredOnly))
+                    if (f.FieldType == typeof(XPDelayedProperty)) l.Add(f);
+            return l.ToArray();
+        }
         protected PersistentBase(Session session)
         {
             this.session = session;
+            // XPO gives every XPDelayedProperty field (the storage of a [Delayed] member) its holder.
+            foreach (var f in delayedFields.GetOrAdd(GetType(), DelayedFields))
+                if (f.GetValue(this) == null) f.SetValue(this, new XPDelayedProperty());
             if (session == null) return;
             if (session.IsObjectsLoading) { isLoading = true; return; }
             isNew = true;
