@@ -56,3 +56,20 @@ Public Class T041bProstredie
         End Try
     End Sub
 End Class
+
+''' <summary>
+''' The data bridges registered as 039 MostikyDataMain.Init registers the payroll one (PamDll = eAplikaciaTyp.Pam)
+''' and published as MostikyDataEcoSun.Instance, through which the program's menus call them.
+''' </summary>
+Public Class T041bMostiky
+    Inherits MostikyDataEcoSun
+
+    Public Shared Function Registruj() As MostikyDataEcoSun
+        If MostikyDataEcoSun.Instance Is Nothing Then
+            Dim m As New T041bMostiky()
+            m.Mostiky.Add(eAplikaciaTyp.Pam, New MostikDataPamDll)
+            SetInstance(m)
+        End If
+        Return MostikyDataEcoSun.Instance
+    End Function
+End Class
