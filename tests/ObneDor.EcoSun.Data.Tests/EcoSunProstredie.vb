@@ -42,12 +42,12 @@ Public Class EcoSunProstredie
         App.AktualneSDatoveProstredie.ConnectionStringPreDatoveProstredie = dp
         App.SpolocneAppData.ConnectStringSun = ConnectionSun.DajConnectionString(zaznam)
         App.NastavDefaultDataLayerSun(App.SpolocneAppData.ConnectStringSun, AutoCreateOption.DatabaseAndSchema)
-        ' The log-in: the user's record becomes the application's current user.
-        Using uow As New UnitOfWorkEcoSun(App)
-            Dim u As New tUzivatelEcoSun(uow) With {.LoginMeno = "Test"}
-            uow.CommitChanges()
-        End Using
-        App.AktualnyUzivatel = New UnitOfWorkEcoSun(App).FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", "Test"))
+        ' The year opened (036 SpolocneAppWin): the data layer made anew with the year's tables in its dictionary.
+        App.ResetDatalayer(True, Nothing)
+        ' The environment's first users (036 SpravaDatovehoProstredia: administrators' group, administrator, system),
+        ' then the log-in: the administrator becomes the application's current user.
+        Inicializacia.DataVytvor(App)
+        App.AktualnyUzivatel = New UnitOfWorkEcoSun(App).FindObject(Of tUzivatel)(CriteriaOperator.Parse("TypUzivatel = ?", eTypUzivatel.AdminUzivatel))
         Nastav()
     End Sub
 
