@@ -17,6 +17,7 @@ Public Class EcoSunProstredie
 
     Public Sub New(Optional provider As eXPOProviders = eXPOProviders.SQLite, Optional server As ServerDatabazy = Nothing)
         Directory.CreateDirectory(Adresar)
+        MostikyProgramu.Zaregistruj()
         App = New AplikaciaDataEcosun(ObneDor.Fw.Base.Licencie.DefaultModul, New SpolocneAppDataEcoSun())
         App.AplikaciaCfg.EswWebServiceUrl = Monitor.Url
         App.AplikaciaCfg.HeartBeatAdresaPreIP = "127.0.0.1"
@@ -64,6 +65,21 @@ Public Class EcoSunProstredie
         App.InitParametre()
         App.NaplnParametre(Nothing)
     End Sub
+
+    ''' <summary>
+    ''' The data bridges as 039 MostikyDataMain registers them before the data is made; of them only PAM's
+    ''' (MostikDataPamDll) is part 041's, the others live in parts the tests do not load.
+    ''' </summary>
+    Private NotInheritable Class MostikyProgramu
+        Inherits MostikyDataEcoSun
+
+        Public Shared Sub Zaregistruj()
+            If MostikyDataEcoSun.Instance IsNot Nothing Then Return
+            Dim m As New MostikyProgramu()
+            m.Mostiky.Add(eAplikaciaTyp.Pam, New MostikDataPamDll())
+            SetInstance(m)
+        End Sub
+    End Class
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Monitor.Dispose()
