@@ -22,6 +22,8 @@ Public Class EcoSunProstredie
         App.AplikaciaCfg.EswWebServiceUrl = Monitor.Url
         App.AplikaciaCfg.HeartBeatAdresaPreIP = "127.0.0.1"
         App.SpolocneAppData.NoTimers = True
+        ' The user's language and its culture (036 SpravaDatovehoProstredia on choosing the environment).
+        AplikaciaBase.ZapniCultureInfo(App.SpolocneAppBase.SkratkaJazyka)
         ' The year and period the user chose after log-in (a calendar year).
         Dim rok = Now.Year
         App.ROT = New AppRokObdobieTyp With {.AppRok = New AppRok With {.Rok = rok.ToString(), .RokuZaciatok = New Date(rok, 1, 1), .RokuKoniec = New Date(rok, 12, 31)},
