@@ -22,7 +22,7 @@ Public Class MostikDataPamTesty
                 kmenOid = z.Oid : aktualneOid = aktualne.Oid
             End Using
 
-            T041bMostiky.Registruj().MostikPam.VolajVolbu(p.App, 9, Nothing)
+            MostikyDataEcoSun.Instance.MostikPam.VolajVolbu(p.App, 9, Nothing)
 
             Using uow As New UnitOfWorkEcoSun(p.App)
                 Assert.Equal(aktualneOid, uow.GetObjectByKey(Of tPamKmen)(kmenOid).PamKmenParametre.Oid)
@@ -41,7 +41,7 @@ Public Class MostikDataPamTesty
                 oid = par.Oid
             End Using
 
-            T041bMostiky.Registruj().MostikPam.VolajVolbu(p.App, 11, Nothing)
+            MostikyDataEcoSun.Instance.MostikPam.VolajVolbu(p.App, 11, Nothing)
 
             Using uow As New UnitOfWorkEcoSun(p.App)
                 Assert.Equal(New Date(2024, 3, 1), uow.GetObjectByKey(Of tPamKmenParametre)(oid).Od)
@@ -62,7 +62,7 @@ Public Class MostikDataPamTesty
                 kmenOid = z.Oid
             End Using
 
-            T041bMostiky.Registruj().MostikPam.VolajVolbu(p.App, 12, Nothing)
+            MostikyDataEcoSun.Instance.MostikPam.VolajVolbu(p.App, 12, Nothing)
 
             Using uow As New UnitOfWorkEcoSun(p.App)
                 Dim zostal = Assert.Single(New XPCollectionSun(Of tPamKmenParametre)(uow))
@@ -81,7 +81,7 @@ Public Class MostikDataPamTesty
             Using uow As New UnitOfWorkEcoSun(p.App)
                 Dim param As New MostikDataParams With {.UnitOfWorkSun = uow}
 
-                T041bMostiky.Registruj().MostikPam.VolajVolbu(p.App, 1300, param)
+                MostikyDataEcoSun.Instance.MostikPam.VolajVolbu(p.App, 1300, param)
 
                 Assert.Equal(GetType(tOdborovyZvaz), param.GetObjectTab)
                 Assert.Equal("OZ1", Assert.Single(param.XPKolekcia.Cast(Of tOdborovyZvaz)()).OzKod)

@@ -2,32 +2,37 @@ Imports System.Net
 Imports WebServers.StandIn
 
 ''' <summary>
-''' t041b's EcoSun environment on SQLite, joined as the program joins it (AplikaciaDataEcosun with
-''' SpolocneAppDataEcoSun as 039 modMain creates it, a tDatoveProstredie record, ConnectionSun, the data
-''' layer with the schema) and a logged-in user. The maker's monitor and customer service run on this
-''' machine: Aplikacia.cfg points at the monitor stand-in, the process's web proxy at the loopback proxy.
+''' t041b's environment: EcoSunProstredie's set-up up to the log-in (039 modMain's application data, the environment
+''' record on SQLite through ConnectionSun, the year, the first users, the administrator logged in), without its
+''' conversion step (KonverzieEcosun.Konvertuj stops on KonverziaV345 in this round). The maker's customer service
+''' (RasServer stand-in, which refuses every customer) runs on this machine: the process's web proxy setting points
+''' at the loopback proxy that answers for the service's host. All is removed on Dispose.
 ''' </summary>
 Public Class T041bProstredie
     Implements IDisposable
 
     Public ReadOnly Adresar As String = Path.Combine(Path.GetTempPath(), "ecosun-t041b-" & Guid.NewGuid().ToString("N"))
     Public ReadOnly App As AplikaciaDataEcosun
-    Public ReadOnly Monitor As New EswMonitorStandIn.MonitorServer()
     Public ReadOnly Ras As New RasServer()
-    Public ReadOnly Proxy As LoopbackProxy
+    Private ReadOnly Proxy As New LoopbackProxy(Ras)
     Private ReadOnly povodnyProxy As IWebProxy = WebRequest.DefaultWebProxy
+    Private ReadOnly Monitor As New EswMonitorStandIn.MonitorServer()
     Private ReadOnly AppDP As AplikaciaData
 
     Public Sub New()
-        Directory.CreateDirectory(Adresar)
-        Proxy = New LoopbackProxy(Ras)
         Environment.SetEnvironmentVariable("https_proxy", Proxy.Address.ToString())
         WebRequest.DefaultWebProxy = New WebProxy(Proxy.Address)
-        App = New AplikaciaDataEcosun(eAplikaciaTyp.EcoSun, New SpolocneAppDataEcoSun())
+        Directory.CreateDirectory(Adresar)
+        If MostikyDataEcoSun.Instance Is Nothing Then T041bMostiky.Zaregistruj()
+        App = New AplikaciaDataEcosun(ObneDor.Fw.Base.Licencie.DefaultModul, New SpolocneAppDataEcoSun())
         App.AplikaciaCfg.EswWebServiceUrl = Monitor.Url
         App.AplikaciaCfg.HeartBeatAdresaPreIP = "127.0.0.1"
-        App.ROT = New AppRokObdobieTyp With {.AppRok = New AppRok With {.Rok = Now.Year.ToString()}, .Obdobie = Now.Month, .Aplikacia = eAplikaciaTyp.EcoSun}
-        Dim dp As String = SQLiteConnectionProvider.GetConnectionString(Path.Combine(Adresar, "DatoveProstredia.db"))
+        App.SpolocneAppData.NoTimers = True
+        AplikaciaBase.ZapniCultureInfo(App.SpolocneAppBase.SkratkaJazyka)
+        Dim rok = Now.Year
+        App.ROT = New AppRokObdobieTyp With {.AppRok = New AppRok With {.Rok = rok.ToString(), .RokuZaciatok = New Date(rok, 1, 1), .RokuKoniec = New Date(rok, 12, 31)},
+            .Obdobie = Now.Month, .Aplikacia = ObneDor.Fw.Base.Licencie.DefaultModul}
+        Dim dp = SQLiteConnectionProvider.GetConnectionString(Path.Combine(Adresar, "DatoveProstredia.db"))
         AppDP = New AplikaciaData(eAplikaciaTyp.Data, New SpolocneAppData())
         AppDP.NastavDefaultDataLayerSun(dp, AutoCreateOption.DatabaseAndSchema)
         Dim uowDP As New UnitOfWorkSun(AppDP)
@@ -37,12 +42,9 @@ Public Class T041bProstredie
         App.AktualneSDatoveProstredie.ConnectionStringPreDatoveProstredie = dp
         App.SpolocneAppData.ConnectStringSun = ConnectionSun.DajConnectionString(zaznam)
         App.NastavDefaultDataLayerSun(App.SpolocneAppData.ConnectStringSun, AutoCreateOption.DatabaseAndSchema)
-        ' The login: the user's record becomes the application's current user.
-        Using uow As New UnitOfWorkEcoSun(App)
-            Dim u As New tUzivatel(uow) With {.LoginMeno = "admin"}
-            uow.CommitChanges()
-        End Using
-        App.AktualnyUzivatel = New UnitOfWorkEcoSun(App).FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ?", "admin"))
+        App.ResetDatalayer(True, Nothing)
+        Inicializacia.DataVytvor(App)
+        App.AktualnyUzivatel = New UnitOfWorkEcoSun(App).FindObject(Of tUzivatel)(CriteriaOperator.Parse("TypUzivatel = ?", eTypUzivatel.AdminUzivatel))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -52,24 +54,21 @@ Public Class T041bProstredie
         Monitor.Dispose()
         Try
             App.Dispose()
+            AppDP.Dispose()
         Catch
         End Try
     End Sub
 End Class
 
 ''' <summary>
-''' The data bridges registered as 039 MostikyDataMain.Init registers the payroll one (PamDll = eAplikaciaTyp.Pam)
-''' and published as MostikyDataEcoSun.Instance, through which the program's menus call them.
+''' The data bridges as 039 MostikyDataMain registers 041's (PamDll = eAplikaciaTyp.Pam), published as MostikyDataEcoSun.Instance.
 ''' </summary>
-Public Class T041bMostiky
+Public NotInheritable Class T041bMostiky
     Inherits MostikyDataEcoSun
 
-    Public Shared Function Registruj() As MostikyDataEcoSun
-        If MostikyDataEcoSun.Instance Is Nothing Then
-            Dim m As New T041bMostiky()
-            m.Mostiky.Add(eAplikaciaTyp.Pam, New MostikDataPamDll)
-            SetInstance(m)
-        End If
-        Return MostikyDataEcoSun.Instance
-    End Function
+    Public Shared Sub Zaregistruj()
+        Dim m As New T041bMostiky()
+        m.Mostiky.Add(eAplikaciaTyp.Pam, New MostikDataPamDll())
+        SetInstance(m)
+    End Sub
 End Class
