@@ -47,7 +47,10 @@ Public Class ZaznamyTesty
             Dim oid As Guid
             Using uow As New UnitOfWorkEcoSun(p.App)
                 Dim sklad As New tSklad(uow) With {.Cislo = "01", .Nazov = "Hlavný sklad"}
-                Dim karta As New tKartaSkladova(uow) With {.Sklad = sklad, .Cislo = "DOSKA-20", .Nazov = "Doska smreková 20 mm"}
+                Dim dph As New tDphSadzba(uow) With {.Percento = 23D, .TypDph = eDphTyp.Základná, .Uroven = eDphUroven.Prvá}
+                Dim mj As New tMJ(uow) With {.Kod = "ks"}
+                Dim katalog As New tKatalog(uow) With {.Cislo = "DOSKA-20", .Nazov = "Doska smreková 20 mm", .DphSadzba = dph, .MJ = mj}
+                Dim karta As New tKartaSkladova(uow) With {.Sklad = sklad, .Katalog = katalog, .Cislo = "DOSKA-20", .Nazov = "Doska smreková 20 mm"}
                 Uloz(uow)
                 oid = karta.Oid
             End Using
@@ -55,6 +58,7 @@ Public Class ZaznamyTesty
                 Dim karta = uow.GetObjectByKey(Of tKartaSkladova)(oid)
                 Assert.Equal("Doska smreková 20 mm", karta.Nazov)
                 Assert.Equal("01", karta.Sklad.Cislo)
+                Assert.Equal("DOSKA-20", karta.Katalog.Cislo)
             End Using
         End Using
     End Sub
