@@ -47,7 +47,7 @@ Public Class ZaznamyTesty
             Dim oid As Guid
             Using uow As New UnitOfWorkEcoSun(p.App)
                 Dim sklad As New tSklad(uow) With {.Cislo = "01", .Nazov = "Hlavný sklad"}
-                Dim dph As New tDphSadzba(uow) With {.Percento = 23D, .TypDph = eDphTyp.Základná, .Uroven = eDphUroven.Prvá}
+                Dim dph As New tDphSadzba(uow) With {.Percento = 23D, .TypDph = eDphTyp.Základná, .Uroven = eDphUroven.Prvá, .PlatnostOd = New Date(2025, 1, 1), .PlatnostDo = New Date(2099, 12, 31)}
                 Dim mj As New tMJ(uow) With {.Kod = "ks"}
                 Dim katalog As New tKatalog(uow) With {.Cislo = "DOSKA-20", .Nazov = "Doska smreková 20 mm", .DphSadzba = dph, .MJ = mj}
                 Dim karta As New tKartaSkladova(uow) With {.Sklad = sklad, .Katalog = katalog, .Cislo = "DOSKA-20", .Nazov = "Doska smreková 20 mm"}
