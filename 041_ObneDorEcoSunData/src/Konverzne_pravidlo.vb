@@ -82,7 +82,7 @@ Public Class KonverziaV641
                     ' Unlike the SQL Server and MySQL branches, this one has no join filter.
                     ' Every row of the table is updated, and a line with no matching card gets
                     ' a null Katalog.
-                    strSql = $"Update ""{pol}"" p SET p.""Katalog"" = (Select FIRST 1 k.""Katalog"" FROM ""{karta}"" k WHERE k.""Oid"" = p.""SkladKarta""), p.""OptimisticLockField""=p.""OptimisticLockField""+1"
+                    strSql = $"Update ""{pol}"" p SET ""Katalog"" = (Select k.""Katalog"" FROM ""{karta}"" k WHERE k.""Oid"" = p.""SkladKarta"" LIMIT 1), ""OptimisticLockField""=p.""OptimisticLockField""+1"
                 Case Else
                     ' An unknown engine throws rather than returning, so the rule fails
                     ' visibly instead of leaving the lines without Katalog.
