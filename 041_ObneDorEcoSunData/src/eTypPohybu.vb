@@ -2,4 +2,6 @@
 ' one; each member's number is the code its name carries.
 Public Enum eTypPohybu
     VyhradnyZakaznik_114 = 114
+    Interny = 425 ' DataSpolfunSelneRix (orders, tDokladOPF): code 425 "Interné objednávky došlé", the only internal order code in DatoveFunkcieEcosun.9
+    VydajkaSkladovehoDokladu = 200 ' PeppolExportImport.9 (BT-16 of a tDokladVE): code 200 "Výdaj externý", the plain external stock issue slip in DatoveFunkcieEcosun.9
 End Enum
