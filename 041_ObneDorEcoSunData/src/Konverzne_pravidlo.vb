@@ -246,7 +246,7 @@ Public Class KonverziaV719
 
             ' IdTypeHB is compared as a string, which is why the identifiers are passed
             ' through ToString.
-            Dim tmpStary = CType(luow.FindObject(GetType(tTypHomeBank), CriteriaOperator.Parse("IdTypeHB = ? ", toString)), tTypHomeBank)
+            Dim tmpStary = CType(luow.FindObject(GetType(tTypHomeBank), CriteriaOperator.Parse("IdTypeHB = ? ", CInt(toString))), tTypHomeBank)
             If tmpStary IsNot Nothing Then
                 ' A home-banking record may point at the old type through either XTypHB or
                 ' XTypFRX. Both references are cleared and committed before the delete, so the
