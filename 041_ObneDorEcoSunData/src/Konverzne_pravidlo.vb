@@ -82,7 +82,7 @@ Public Class KonverziaV641
                     ' Unlike the SQL Server and MySQL branches, this one has no join filter.
                     ' Every row of the table is updated, and a line with no matching card gets
                     ' a null Katalog.
-                    strSql = $"Update ""{pol}"" p SET p.""Katalog"" = (Select FIRST 1 k.""Katalog"" FROM ""{karta}"" k WHERE k.""Oid"" = p.""SkladKarta""), p.""OptimisticLockField""=p.""OptimisticLockField""+1"
+                    strSql = $"Update ""{pol}"" p SET ""Katalog"" = (Select k.""Katalog"" FROM ""{karta}"" k WHERE k.""Oid"" = p.""SkladKarta"" LIMIT 1), ""OptimisticLockField""=p.""OptimisticLockField""+1"
                 Case Else
                     ' An unknown engine throws rather than returning, so the rule fails
                     ' visibly instead of leaving the lines without Katalog.
@@ -246,7 +246,7 @@ Public Class KonverziaV719
 
             ' IdTypeHB is compared as a string, which is why the identifiers are passed
             ' through ToString.
-            Dim tmpStary = CType(luow.FindObject(GetType(tTypHomeBank), CriteriaOperator.Parse("IdTypeHB = ? ", toString)), tTypHomeBank)
+            Dim tmpStary = CType(luow.FindObject(GetType(tTypHomeBank), CriteriaOperator.Parse("IdTypeHB = ? ", CInt(toString))), tTypHomeBank)
             If tmpStary IsNot Nothing Then
                 ' A home-banking record may point at the old type through either XTypHB or
                 ' XTypFRX. Both references are cleared and committed before the delete, so the
