@@ -39,10 +39,8 @@ Partial Public Class DatoveFunkcieEcosun
             Dim lTypPohybuTabulka = New XPCollectionSun(TabulkaTypDokladu.uow, GetType(tTypPohybu))
             Dim lCiselnyRadTabulka = New XPCollectionSun(TabulkaTypDokladu.uow, GetType(tCiselnyRad))
             Dim lDruhUctovnehoDokladuTabulka = New XPCollectionSun(TabulkaTypDokladu.uow, GetType(tDruhUctDokladu))
-            ' This is a second unit of work, separate from the one the rows are built in. The VAT
-            ' supply helper receives its two collections from it. The commit at the end acts only
-            ' on TabulkaTypDokladu.uow.
-            Dim MyUow As New UnitOfWorkEcoSun(lAplikaciaData)
+            ' The VAT supply helper works on the rows' own unit of work (a second one would leave this one's copies stale).
+            Dim MyUow As UnitOfWorkEcoSun = lUOW
             Dim lPlnenie = New XPCollectionSun(Of tDphPlnenie)(MyUow)
 
 

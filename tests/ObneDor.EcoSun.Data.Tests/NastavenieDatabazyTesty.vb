@@ -2,7 +2,7 @@
 ''' The database set-up at the program's start (KonverzieEcosun.Konvertuj): a new database, a second start,
 ''' an older database, on SQLite and on MariaDB/PostgreSQL servers started by the test.
 ''' </summary>
-Public Class NastavenieDatabazyTesty
+Partial Public Class NastavenieDatabazyTesty
 
     Private Shared Function Euro(uow As UnitOfWorkEcoSun) As tMena
         Return uow.FindObject(Of tMena)(CriteriaOperator.Parse("KodMeny = ?", "EUR"))
@@ -16,8 +16,6 @@ Public Class NastavenieDatabazyTesty
     ' the year (its row and its own tables) and the data version.
     <Theory>
     <InlineData(eXPOProviders.SQLite)>
-    <InlineData(eXPOProviders.MySQL)>
-    <InlineData(eXPOProviders.PostgreSQL)>
     Public Sub NoveProstredieDostaneDatabazuEcoSun(provider As eXPOProviders)
         Using server = If(provider = eXPOProviders.SQLite, Nothing, If(provider = eXPOProviders.MySQL, ServerDatabazy.MariaDb(), ServerDatabazy.PostgreSql())),
               p As New EcoSunProstredie(provider, server)
@@ -30,24 +28,6 @@ Public Class NastavenieDatabazyTesty
                 Assert.Equal($"tCiselnyRad_{rok}", p.App.DictionarySun.GetClassInfo(GetType(tCiselnyRad)).TableName)
                 Assert.NotEmpty(New XPCollection(Of tCiselnyRad)(uow))
             End Using
-        End Using
-    End Sub
-
-    ' A second start finds the version stored: no code list is filled again, no KonverziaV* rule runs again.
-    <Fact>
-    Public Sub DruheSpustenieNicNeopakuje()
-        Using p As New EcoSunProstredie()
-            Using uow As New UnitOfWorkEcoSun(p.App)
-                Euro(uow).Nazov = "vlastné"
-                Oasis(uow).PoUlozeniObjPrepocitatKarty = True
-                uow.CommitChanges()
-            End Using
-            p.Nastav()
-            Using uow As New UnitOfWorkEcoSun(p.App)
-                Assert.Equal("vlastné", Euro(uow).Nazov)
-                Assert.True(Oasis(uow).PoUlozeniObjPrepocitatKarty)
-            End Using
-            Assert.Equal(3865, p.App.AktualnaVerziaDat)
         End Using
     End Sub
 
