@@ -348,7 +348,7 @@ Partial Public Class EditWfs
     ''' </summary>
     Private Sub OdoslatZamietnutieDodavatelovi()
         Dim osobaorg As tWfsOsobaOrganizacia = Nothing
-        Dim postName As String = My.Resources.Pro_EditWfs_Dodavatel
+        Dim postName As String = My.Resources.Dodávateľ
         Dim Dodavatel As Data.tOsoba = Nothing
 
         If Wfs.Organizacia IsNot Nothing Then
@@ -371,7 +371,7 @@ Partial Public Class EditWfs
 
         If Dodavatel IsNot Nothing AndAlso Dodavatel.Mail IsNot Nothing Then
             Dim sch = New WfsSchvalovanie(AplikaciaData)
-            sch.PosliNotifikaciuDodavatelovi(Dodavatel.Mail.Cislo, OdosielatelMail, Wfs, postName, True)
+            sch.PosliNotifikaciuDodavatelovi(Dodavatel.Mail.Cislo, OdosielatelMail, Wfs, postName, True, eWfsAgenda.Dodávateľ_zamietnutá_faktúra)
         End If
 
     End Sub
@@ -488,7 +488,7 @@ Partial Public Class EditWfs
     Private Sub FiltrujCenovuPonuku()
         If Loaded = False OrElse Wfs Is Nothing OrElse BSearchLookUpEditLinqCenovaPonuka.LinqIFSource Is Nothing Then Exit Sub
         Dim Organizacia = If(MaHodnotu(BSearchLookUpEditLinqSchvalujeOrganizacia.EditValue), CType(BSearchLookUpEditLinqSchvalujeOrganizacia.EditValue, Guid), Guid.Empty)
-        BSearchLookUpEditLinqCenovaPonuka.UpdateWhere(CriteriaOperator.Parse($"{NameOf(tWfsCenovaPonuka.SchvalujeOrganizacia)}.Oid=?", Organizacia))
+        BSearchLookUpEditLinqCenovaPonuka.UpdateWhere(CriteriaOperator.Parse($"{NameOf(tWfs.SchvalujeOrganizacia)}.Oid=?", Organizacia))
         ' Ak existuje vazba
         If Wfs.CenovaPonuka IsNot Nothing AndAlso (Organizacia = Guid.Empty OrElse If(Wfs.CenovaPonuka.SchvalujeOrganizacia?.Oid, Guid.Empty) <> Organizacia) Then
             BSearchLookUpEditLinqCenovaPonuka.EditValue = Nothing

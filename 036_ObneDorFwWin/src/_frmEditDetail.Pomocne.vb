@@ -198,6 +198,13 @@ Partial Public Class _frmEditDetail
         BindXpoGridLookup(lLookUpEdit, lDisplayMember, lDataSource, lDataMember, lStlpce, lSirkaPopup, lTextPrazdny)
     End Sub
 
+    ''' <summary>A search lookup over a query (a QueryHelper or a query object).</summary>
+    Public Sub BindSearchLookUpEditLinq(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lQuery As Object, ByVal lDataMember As String,
+                                        ByVal lStlpce As String(), Optional ByVal lSirkaPopup As Integer = 0, Optional ByVal lSirkaPopupOkna As Integer = 0)
+        SpolFun.BindSearchLookUpEditLinq(lLookUpEdit, lDisplayMember, lQuery, lDataMember, lStlpce, Nothing, lSirkaPopup, lSirkaPopupOkna)
+        Naviaz(TryCast(lLookUpEdit, Control), "EditValue", lDataMember)
+    End Sub
+
     ''' <summary>A lookup over a query of the form's unit of work.</summary>
     Public Sub BindXpoLookupLinq(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lQuery As Object, ByVal lDataMember As String,
                                  ByVal lStlpce As String(), Optional ByVal lSirkaPopup As Integer = 0)

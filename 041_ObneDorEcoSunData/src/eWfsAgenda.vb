@@ -31,4 +31,8 @@ Public Enum eWfsAgenda
     <ComponentModel.Description("eFaktúry došlé")> <DescriptionEN("Incoming eInvoices")> eFaktúryDošlé = 120
     <Description("Faktúry vystavené")>
     <DescriptionEN("Issued invoices")> FaktúryVystavené = 200
+    <Description("Zmluva - úhrada faktúry")>
+    <DescriptionEN("Contract - invoice payment")> ZmluvaUhradaFaktura = 90
+    <Description("Iná")>
+    <DescriptionEN("Other")> iny = 999
 End Enum

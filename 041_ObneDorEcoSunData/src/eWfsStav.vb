@@ -10,4 +10,6 @@ Public Enum eWfsStav
     <DescriptionEN("Rejected")> Zamietnuté = 2
     <DescriptionEN("Held")> Pozdržané = 3
     <DescriptionEN("Completed")> Ukončené = 4
+    ' A name other files use for the member above.
+    Neuspech = Zamietnuté
 End Enum

@@ -8,4 +8,10 @@ Public Enum eWfsStavOverenia
     <DescriptionEN("In progress")> Prebieha = 0
     <DescriptionEN("Verified")> Overené = 1
     <DescriptionEN("Rejected")> Zamietnuté = 2
+    ''' <summary>Handed over to the approval steps of its definition.</summary>
+    <DescriptionEN("Approval")> Schvalovanie = 3
+    ' Names other files use for the members above.
+    NaOverenie = Prebieha
+    Overeny = Overené
+    Zamietnuty = Zamietnuté
 End Enum

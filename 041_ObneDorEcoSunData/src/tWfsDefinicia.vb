@@ -14,6 +14,9 @@ Public Class tWfsDefinicia
   Public Shared EditForm As Type
   <NonPersistent>
   Public Shared GridForm As Type
+  ''' <summary>Names of the type and threshold members, for criteria texts.</summary>
+  Public Const ESF_Typ As String = "Typ"
+  Public Const ESF_NadSumu As String = "NadSumu"
 #End Region
 
   Public Sub New(ByVal session As Session)
