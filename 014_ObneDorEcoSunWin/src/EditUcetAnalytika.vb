@@ -112,7 +112,7 @@ Public Class EditUcetAnalytika
 
     Private Sub EditUcetAnalytika_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' A new account started from a synthetic account begins with that account's number.
-        If EditMod = EditModNovy Then
+        If EditMod = EditMod.Novy Then
             If ParentObject IsNot Nothing Then
                 CType(EditObject, tUcetAnalytika).Ucet = CType(ParentObject, tUcetSyntetika).Ucet
             End If

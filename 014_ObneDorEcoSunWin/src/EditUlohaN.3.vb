@@ -36,23 +36,23 @@ Partial Public Class EditUlohaN
         ' Vykonal and the resource lookup still list all valid users.
         If DirectCast(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.UlohyLenPodriadenym Then
             xpColPodriadeni = DatoveFunkcieEcosun.XpColPodriadeniUzivatelia(EditUnitOfWork)
-            BindXpoLookup(BLookUpEditZodpovedny, tUloha.Fields.LoginMeno.PropertyName, xpColPodriadeni,
-                            tUloha.Fields.Zodpovedny.PropertyName & "!", {tUloha.Fields.LoginMeno.PropertyName})
+            BindXpoLookup(BLookUpEditZodpovedny, tUzivatel.Fields.LoginMeno.PropertyName, xpColPodriadeni,
+                            tUloha.Fields.Zodpovedny.PropertyName & "!", {tUzivatel.Fields.LoginMeno.PropertyName})
         Else
-            BindXpoLookupView(BLookUpEditZodpovedny, tUloha.Fields.LoginMeno.PropertyName, xpViewPlatni,
-                            tUloha.Fields.Zodpovedny.PropertyName & "!", {tUloha.Fields.LoginMeno.PropertyName}, 0)
+            BindXpoLookupView(BLookUpEditZodpovedny, tUzivatel.Fields.LoginMeno.PropertyName, xpViewPlatni,
+                            tUloha.Fields.Zodpovedny.PropertyName & "!", {tUzivatel.Fields.LoginMeno.PropertyName}, 0)
         End If
 
-        BindXpoLookupView(BLookUpEditZadal, tUloha.Fields.LoginMeno.PropertyName, xpViewPlatni,
-                               tUloha.Fields.Zadal.PropertyName & "!", {tUloha.Fields.LoginMeno.PropertyName}, 0)
+        BindXpoLookupView(BLookUpEditZadal, tUzivatel.Fields.LoginMeno.PropertyName, xpViewPlatni,
+                               tUloha.Fields.Zadal.PropertyName & "!", {tUzivatel.Fields.LoginMeno.PropertyName}, 0)
 
-        BindXpoLookupView(BLookUpVykonal, tUloha.Fields.LoginMeno.PropertyName, xpViewPlatni,
-                           tUloha.Fields.Vykonal.PropertyName & "!", {tUloha.Fields.LoginMeno.PropertyName}, 0)
+        BindXpoLookupView(BLookUpVykonal, tUzivatel.Fields.LoginMeno.PropertyName, xpViewPlatni,
+                           tUloha.Fields.Vykonal.PropertyName & "!", {tUzivatel.Fields.LoginMeno.PropertyName}, 0)
 
         ' This editor writes the same Zodpovedny field as BLookUpEditZodpovedny, so a choice in
         ' either one replaces the other. It always uses the full user list.
-        BindXpoLookupView(BLookUpEditResource, tUloha.Fields.LoginMeno.PropertyName, xpViewPlatni,
-                               tUloha.Fields.Zodpovedny.PropertyName & "!", {tUloha.Fields.LoginMeno.PropertyName}, 0)
+        BindXpoLookupView(BLookUpEditResource, tUzivatel.Fields.LoginMeno.PropertyName, xpViewPlatni,
+                               tUloha.Fields.Zodpovedny.PropertyName & "!", {tUzivatel.Fields.LoginMeno.PropertyName}, 0)
 
         BindXpoLookupView(BLookUpPripadStav, tStavPripadu.Fields.Stav.PropertyName,
           GetView(Of tStavPripadu)(Nothing, Nothing),
@@ -95,13 +95,13 @@ Partial Public Class EditUlohaN
 
 
         ' Each checked combo gets its own user collection.
-        BindCheckedComboBox(BCheckedComboBoxDalsiZodp, DataSpolFun.XpColPlatniUzivatelia(EditUnitOfWork, Nothing), tUloha.Fields.LoginMeno.PropertyName,
+        BindCheckedComboBox(BCheckedComboBoxDalsiZodp, DataSpolFun.XpColPlatniUzivatelia(EditUnitOfWork, Nothing), tUzivatel.Fields.LoginMeno.PropertyName,
                           tUloha.Fields.Oid.PropertyName, tUloha.Fields.DalsiZodpovedni.PropertyName)
 
-        BindCheckedComboBox(BCheckedComboBoxDalsiVykon, DataSpolFun.XpColPlatniUzivatelia(EditUnitOfWork, Nothing), tUloha.Fields.LoginMeno.PropertyName,
+        BindCheckedComboBox(BCheckedComboBoxDalsiVykon, DataSpolFun.XpColPlatniUzivatelia(EditUnitOfWork, Nothing), tUzivatel.Fields.LoginMeno.PropertyName,
                          tUloha.Fields.Oid.PropertyName, tUloha.Fields.DalsiVykonali.PropertyName)
 
-        BindCheckedComboBox(BCheckedComboBoxSleduju, DataSpolFun.XpColPlatniUzivatelia(EditUnitOfWork, Nothing), tUloha.Fields.LoginMeno.PropertyName,
+        BindCheckedComboBox(BCheckedComboBoxSleduju, DataSpolFun.XpColPlatniUzivatelia(EditUnitOfWork, Nothing), tUzivatel.Fields.LoginMeno.PropertyName,
                           tUloha.Fields.Oid.PropertyName, tUloha.Fields.SledujuOid.PropertyName)
 
         If DirectCast(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.CrmUlohaDalsieZariadenia Then
