@@ -14,6 +14,9 @@ Partial Public Class EditTypDokladu
 
     Private ColCiselnyRad As XpViewSun
     Private ColSchvalovanie As XpViewSun
+    ' Declared besides only in ObneDor/SelneRix/Win/EditTypDokladu.vb, the repeat of this form's declarations.
+    Private components As System.ComponentModel.IContainer
+    Private ColProtiTyp2 As XPCollectionSun(Of tDokladTyp)
 
     Private Sub NastavMini(PovolVsetko As Boolean)
         Dim Visi = LayoutVisibility.Always

@@ -7,7 +7,7 @@ Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraEditors
 Imports ObneDor.SelneRix.Data.ApexCfg
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 
     Partial Public Class EditTypDokladu
         Inherits ObneDor.Fw.Win._frmEditDetail

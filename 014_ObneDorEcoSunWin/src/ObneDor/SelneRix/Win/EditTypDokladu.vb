@@ -6,7 +6,7 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.SelneRix.Data
 Imports ObneDor.SelneRix.Data.Shared
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class EditTypDokladu
     Inherits ObneDor.Fw.Win._frmEditDetail

@@ -9,38 +9,10 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class EditZmluva
     Inherits ObneDor.Fw.Win._frmEditDetail
 
-    Friend WithEvents BXtraTabPageDodatky As bXtraTabPage
-    Friend WithEvents BXtraTabPageTextyDodatkov As bXtraTabPage
-    Friend WithEvents BLayoutControlGroupDalsie As bLayoutControlGroup
-    Friend WithEvents BLookUpEditZastupenyOd As bLookUpEditXpc
-    Friend WithEvents LayoutControlItem2 As bLayoutControlItem
-    Friend WithEvents BLookUpEditXpcZodpovednyOD As bLookUpEditXpc
-    Friend WithEvents BLayoutControlItemZodpovednyOdb As bLayoutControlItem
-    Friend WithEvents BLookUpEditZastupenyDod As bLookUpEditXpc
-    Friend WithEvents LayoutControlItem1 As bLayoutControlItem
-    Friend WithEvents BEmptySpaceItem3 As bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem6 As bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem7 As bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem8 As bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem9 As bEmptySpaceItem
-    Friend WithEvents BXtraTabPagePredmety As bXtraTabPage
-    Friend WithEvents BXtraTabPageKontakty As bXtraTabPage
-    Friend WithEvents BCheckEditPodpisanyDodatok As bCheckEdit
-    Friend WithEvents BLayoutControlItemPodpisanyDodatok As bLayoutControlItem
-    Friend WithEvents BXtraTabPagePocitadla As bXtraTabPage
-    Friend WithEvents BXtraTabPagePolozkyNavrhu As bXtraTabPage
-    Friend WithEvents BCheckedComboBoxEditXpc11 As bCheckedComboBoxEditXpc
-    Friend WithEvents BLayoutControlItem3 As bLayoutControlItem
-    Friend WithEvents BCheckEditAkoVsPouzitCisloZmluvy As bCheckEdit
-    Friend WithEvents BLayoutControlItem4 As bLayoutControlItem
-    Friend WithEvents BCalcEditPredlzitO As bCalcEdit
-    Friend WithEvents BLayoutControlItem5 As bLayoutControlItem
-    Friend WithEvents BCheckEditNavysit As bCheckEdit
-    Friend WithEvents BLayoutControlItemNavysit As bLayoutControlItem
 
 
 #Region "Konstruktory"
