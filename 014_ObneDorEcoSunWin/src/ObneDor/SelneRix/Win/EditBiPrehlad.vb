@@ -19,38 +19,12 @@ Imports DevExpress.XtraCharts
 Imports ObneDor
 Imports DevExpress.Utils
 Imports DevExpress.Xpo
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class EditBiPrehlad
     Inherits ObneDor.Fw.Win._frmEditDetail
 
-    Friend WithEvents BTextEditExcelSubor As ObneDor.Fw.Win.bButtonEdit
-    Friend WithEvents FilterEditorControl1 As DevExpress.XtraFilterEditor.FilterEditorControl
-    Friend WithEvents grpFilter As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents grpStlpce As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents grpNahlad As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents GridControlNahlad As ObneDor.Fw.Win.bGridControl
-    Friend WithEvents BCheckedComboBoxEditRoky As ObneDor.Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents LayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents grpZdruzene As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents BarButtonItemBiPivotTable As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents BarButtonItemBiDashboard As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents BarButtonItemBiRawData As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents BarButtonItemBiSQL As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents BButtonEditCSVsubor As ObneDor.Fw.Win.bButtonEdit
-    Friend WithEvents BButtonEditXMLsubor As ObneDor.Fw.Win.bButtonEdit
-    Friend WithEvents BMemoEditSQL As ObneDor.Fw.Win.bMemoEdit
-    Friend WithEvents grpSQL As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents BCheckEditView As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents grpParametre As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents laySQLview As ObneDor.Fw.Win.bLayoutControlItem
-    Private WithEvents GridViewNahlad As DevExpress.XtraGrid.Views.Grid.GridView
 
 #Region "Premenne a objekty"
-    Private oStlpceHelper As StlpceHelper
-    Private colNahlad As XPServerCollectionSourceSun
-    Private JeRocna As Boolean
-    Private oBiHelperWin As BiHelperWin
-    Private uPanelParametre As uPanelBiParametreBase
 #End Region
 
 #Region "Init a Load"
@@ -162,11 +136,6 @@ Partial Public Class EditBiPrehlad
 
 #Region "Spracovanie udalosti"
 
-    ''' <summary>
-    ''' DoInitNahlad stays False while the column dialog is open and becomes True afterwards,
-    ''' whatever the dialog result.
-    ''' </summary>
-    Private DoInitNahlad As Boolean
     Private Sub OtvorStromStlpcov()
         DoInitNahlad = False
         oStlpceHelper.CommitUow = False

@@ -14,7 +14,7 @@ Imports System.IO
 Imports DevExpress.Utils.Menu
 Imports ObneDor.SelneRix.Data.Esw
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class EditCestovnePravo
     Inherits _frmEditDetail
 

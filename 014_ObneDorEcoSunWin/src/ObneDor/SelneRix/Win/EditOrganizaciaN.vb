@@ -15,49 +15,10 @@ Imports DevExpress.Xpo
 Imports DevExpress.XtraMap
 Imports FinstatApi
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class EditOrganizaciaN
     Inherits ObneDor.Fw.Win._frmEditDetail
 
-    'Pre designer
-    Private components As System.ComponentModel.IContainer
-
-    Friend WithEvents BCheckEditNeplatny As bCheckEdit
-    Friend WithEvents BSpinEditPrekrocenyKredit As bCalcEdit
-    Friend WithEvents BSpinEditPrekrocenyODni As bCalcEdit
-    Friend WithEvents BSpinEditKredit As bCalcEdit
-    Friend WithEvents tabPripady As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabUlohy As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabZariadenia As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabPosta As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabBankoveUcty As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabVykazPrace As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabSaldo As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabVE As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabOD As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabCP As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabPE As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabOV As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabSchvalovatelia As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents BImageComboBoxEditKredObmFA As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BImageComboBoxEditKredObmOBJ As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BCheckEditIndKredit As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents tabProgramy As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabObjekty As bXtraTabPage
-    Friend WithEvents tabPrehliadky As bXtraTabPage
-    Friend WithEvents tabPoruchy As bXtraTabPage
-    Friend WithEvents tabOpravnenia As bXtraTabPage
-    Friend WithEvents tabSkolenia As bXtraTabPage
-    Friend WithEvents BCheckEditWebObchod As bCheckEdit
-    Friend WithEvents BLayoutControlItemWebObchody As bLayoutControlItem
-    Friend WithEvents BCheckEditZakazPredajFA As bCheckEdit
-    Friend WithEvents tabPolozkyDokladov As bXtraTabPage
-    Friend WithEvents BCheckEditPripocitajNevybaveneObj As bCheckEdit
-    Friend WithEvents BImageComboBoxEditKreditNevysporiadaneUhrady As bImageComboBoxEdit
-    Friend WithEvents tabZmluvy As bXtraTabPage
-    Friend WithEvents tabNavrhyZmluv As bXtraTabPage
-    Friend WithEvents BXtraTabPagePolOPF As bXtraTabPage
-    Friend WithEvents BCheckEditVystavitFaLenAkPFA As bCheckEdit
 
     Protected Overrides Sub Dispose(disposing As Boolean)
         If disposing AndAlso components IsNot Nothing Then components.Dispose()
