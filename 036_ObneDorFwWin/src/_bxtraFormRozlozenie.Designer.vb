@@ -168,11 +168,11 @@ Partial Class _bxtraFormRozlozenie
     Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
     Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
     Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents BarButtonItemUloz As DevExpress.XtraBars.BarButtonItem
+    Public WithEvents BarButtonItemUloz As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItemZavri As DevExpress.XtraBars.BarButtonItem
     Public WithEvents BarManagerEdit As bBarManager
     Friend WithEvents RepositoryItemGridLookUpEdit1View As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents BarEditItemPohlad As DevExpress.XtraBars.BarEditItem
+    Public WithEvents BarEditItemPohlad As DevExpress.XtraBars.BarEditItem
     Friend WithEvents RepositoryItemLookUpEditPrehlad As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
     Public WithEvents BarHlavny As DevExpress.XtraBars.Bar
     Friend WithEvents RepositoryItemTextEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit

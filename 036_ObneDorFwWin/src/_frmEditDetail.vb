@@ -91,6 +91,7 @@ Public Class _frmEditDetail
                     End If
                 End If
         End Select
+        If _editObject IsNot Nothing AndAlso (_editMod = EditMod.Novy OrElse _editMod = EditMod.Kopia) Then EditObjectCreating()
         _readOnly = (_editMod = EditMod.Prezeranie)
         VytvorTlacidla()
     End Sub
@@ -193,12 +194,7 @@ Public Class _frmEditDetail
 
     ''' <summary>Saves and opens a new record of the same kind from the grid.</summary>
     Private Sub BarButtonItemNovy_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemNovy.ItemClick
-        If Uloz(SavedType.SaveAndNew) Then
-            Dim panel = PanelGridParent
-            DialogResult = DialogResult.OK
-            Close()
-            panel?.EditacnyFormularSpust(EditMod.Novy)
-        End If
+        BarKlikNovy()
     End Sub
 
     ''' <summary>The edited object.</summary>
@@ -221,10 +217,13 @@ Public Class _frmEditDetail
     End Property
 
     ''' <summary>The unit of work the object is edited in.</summary>
-    Public ReadOnly Property EditUnitOfWork As UnitOfWorkSun
+    Public Property EditUnitOfWork As UnitOfWorkSun
         Get
             Return _uow
         End Get
+        Set(value As UnitOfWorkSun)
+            _uow = value
+        End Set
     End Property
 
     Public ReadOnly Property PanelGridParent As uPanelGrid
@@ -247,10 +246,14 @@ Public Class _frmEditDetail
         End Get
     End Property
 
-    Public ReadOnly Property ParentObject As Object
+    Public Property ParentObject As Object
         Get
             Return EDP?.ParentObject
         End Get
+        Set(value As Object)
+            If EDP Is Nothing Then EDP = New EditDetailParametre
+            EDP.ParentObject = value
+        End Set
     End Property
 
     ''' <summary>Runs once the form has loaded, before it is shown.</summary>
@@ -269,7 +272,8 @@ Public Class _frmEditDetail
     Private Sub _frmEditDetail_Load(sender As Object, e As EventArgs) Handles Me.Load
         InitPanels()
         FormLoad()
-        If _readOnly Then ZakazOpravuNovy(False, False)
+        NastavOpravneniaOpravaNovy()
+        If _readOnly OrElse _editMod = EditMod.Prezeranie Then ZakazOpravuNovy(False, False)
         RaiseEvent PoNacitaniRozlozenia()
     End Sub
 
@@ -305,6 +309,7 @@ Public Class _frmEditDetail
             If kolekcia IsNot Nothing AndAlso Not kolekcia.Contains(_editObject) Then kolekcia.Add(_editObject)
         End If
         If EDP Is Nothing OrElse EDP.Commit Then _uow?.CommitChanges()
+        SaveStatus = eSaveStatus.Saved
         RaiseEvent AfterSave()
         ' The grid the form was opened from hears of the stored record (its hooks) and shows it.
         Dim panel = PanelGridParent
@@ -382,7 +387,7 @@ Public Class _frmEditDetail
 
     ''' <summary>Binds a lookup: its rows come from zdrojDat (a collection), its shown text from zobrazit; a member
     ''' ending in "!" holds the chosen row itself.</summary>
-    Public Sub BindXpoLookup(ByVal ctrl As LookUpEditBase, ByVal zobrazit As String, ByVal zdrojDat As Object, ByVal vlastnost As String, ByVal stlpce As String())
+    Public Sub BindXpoLookup(ByVal ctrl As LookUpEditBase, ByVal zobrazit As String, ByVal zdrojDat As Object, ByVal vlastnost As String, ByVal ParamArray stlpce As String())
         If zdrojDat IsNot Nothing Then ctrl.Properties.DataSource = zdrojDat
         ctrl.Properties.DisplayMember = zobrazit
         ctrl.Properties.ValueMember = If(vlastnost.EndsWith("!"), "", zobrazit)
