@@ -1,5 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class EditLinky
+    Inherits ObneDor.Fw.Win._frmEditDetail
     ''' <summary>
     ''' Required designer variable.
     ''' </summary>

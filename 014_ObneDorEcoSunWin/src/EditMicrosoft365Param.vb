@@ -59,7 +59,7 @@ Public Class EditMicrosoft365Param
         Try
             Dim settings = New MailyMicrosoft365Settings With {
                 .TenantID = Me.BTextEditTenantId.EditValue.ToString(),
-                .ClientSecret = Me.BTextEditClientSecret.EditValue.ToString(),
+                .SecretValue = Me.BTextEditClientSecret.EditValue.ToString(),
                 .SenderEmail = Me.BTextEditSenderEmail.EditValue.ToString(),
                 .ClientId = Me.BTextEditClientId.EditValue.ToString()
             }

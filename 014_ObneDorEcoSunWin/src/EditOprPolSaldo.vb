@@ -43,7 +43,7 @@ Public Class EditOprPolSaldo
         InitializeComponent()
         inicializuj()
 
-        Me.BarBackgroundColor = Konstanty.BackColorSaldo
+        Me.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorSaldo
 
     End Sub
 

@@ -74,7 +74,7 @@ Partial Public Class EditOrganizaciaN
         LayoutControlOrganizacia.EndUpdate()
 
         Me.oPomocnyObjekt = EditObject
-        Me.BarBackgroundColor = Konstanty.BackColorOrganizacie
+        Me.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorOrganizacie
 
     End Sub
 

@@ -357,7 +357,7 @@ Partial Public Class EditOsobaN
   Private Sub SetFormText()
     ' The title gets the organisation name and then the site name appended, each after " / ", and
     ' only when the lookup has a value.
-    Me.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(Me.Text, Konstanty.STR_Kontakt)
+    Me.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(Me.Text, EcoSun.Data.Konstanty.STR_Kontakt)
     If (DataSpolFun.MaHodnotu(Me.BGridLookUpEditOrganizacia.EditValue)) Then
       Dim lOrg As tOrganizacia = CType(Me.BGridLookUpEditOrganizacia.EditValue, tOrganizacia)
       Me.Text = $"{Me.Text} / {lOrg.Nazov}"

@@ -17,6 +17,7 @@ Public Enum ePruhNadpis
     ' Names other files of the program use for these members.
     Nie = Nezobrazovať
     Nezobrazovat = Nezobrazovať
+    NastavNic = Nezobrazovať
     Jednoduchy = ZobrazovaťJednofarebný
     FarbyAplikacie = ZobrazovaťFarbyPoModuloch
     ' The name part 036 uses for the plain (one-colour) title bar.

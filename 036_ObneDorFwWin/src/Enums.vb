@@ -439,6 +439,7 @@ Public Enum EditMod
     emEditNovy = Novy
     <Global.System.ComponentModel.Browsable(False)> TlacPodlaAnalyzySql = 1076
     POR_NEW = Novy
+    fmNovy = Novy
 End Enum
 
 Public Enum FindMode

@@ -100,8 +100,19 @@ Partial Public Class _frmEditDetail
 
     ''' <summary>A lookup over a view of the form's unit of work, bound to the edited object.</summary>
     Public Sub BindXpoLookupView(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lView As Object, ByVal lDataMember As String,
-                                 ByVal lStlpce As String(), ByVal lSirkaPopup As Integer, Optional ByVal lVyska As Integer = -1)
+                                 ByVal lStlpce As String(), Optional ByVal lSirkaPopup As Integer = 0, Optional ByVal lVyska As Integer = -1)
         SpolFun.BindXpoLookupView(lLookUpEdit, lDisplayMember, lView, lDataMember, lStlpce, EditCollection, lSirkaPopup, lVyska)
+    End Sub
+
+    ''' <summary>As BindXpoLookupView, the value being the row's Oid.</summary>
+    Public Sub BindXpoLookupViewGuid(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lView As Object, ByVal lDataMember As String,
+                                     ByVal lStlpce As String(), Optional ByVal lSirkaPopup As Integer = 0, Optional ByVal lVyska As Integer = -1)
+        SpolFun.BindXpoLookupViewGuid(lLookUpEdit, lDisplayMember, lView, lDataMember, lStlpce, EditCollection, lSirkaPopup, lVyska)
+    End Sub
+
+    Public Sub BindXpoLookupViewGuid(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lView As Object, ByVal lDataMember As String,
+                                     ByVal lStlpce As String(), ByVal lEditCollection As Object, Optional ByVal lSirkaPopup As Integer = 0, Optional ByVal lVyska As Integer = -1)
+        SpolFun.BindXpoLookupViewGuid(lLookUpEdit, lDisplayMember, lView, lDataMember, lStlpce, lEditCollection, lSirkaPopup, lVyska)
     End Sub
 
     ''' <summary>As SpolFun.BindXpoLookupView, bound to the collection (or object) given.</summary>

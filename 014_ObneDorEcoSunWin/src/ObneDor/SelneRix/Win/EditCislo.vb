@@ -5,7 +5,7 @@ Imports ObneDor.Fw.Win
 Imports ObneDor.Fw.Data
 Imports DevExpress.Utils
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class EditCislo
 
     ''' <summary>
@@ -81,7 +81,7 @@ Public Class EditCislo
         uPanelGrid.SetImageComboPicturesInColumnEnum(GetType(Data.EnumPriorita), ImageComboBoxEditPriorita, New String() {"prior0", "prior1", "prior2"}, Nothing)
         ImageComboBoxEditPriorita.EditValue = EditObject.GetMemberValue(NameOf(Data.tKomunikacneCislo.Priorita))
 
-        JeXapi = CType(AplikaciaData, Data.AplikaciaDataSelnerix).Nastavenia.Global.CrmXapiPouzivat
+        JeXapi = CType(AplikaciaData, Data.AplikaciaDataEcosun).Nastavenia.Global.CrmXapiPouzivat
 
         ' This is only the starting state. BLookUpTypCisla_EditValueChanged resets both buttons
         ' once a type is selected.
@@ -143,11 +143,11 @@ Public Class EditCislo
     Private Sub ZapniVypniTypyMailov(pZapni As Boolean)
         ' ContentVisible hides the editor but keeps its layout cell. Mail options appear only with
         ' the Fenrevel module and an e-mail type.
-        LayoutControlItemFakturacny.ContentVisible = CType(AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Moduly.Fenrevel And pZapni
-        BLayoutControlItemObj.ContentVisible = CType(AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Moduly.Fenrevel And pZapni
-        LayoutControlItemUpomienkovy.ContentVisible = CType(AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Moduly.Fenrevel And pZapni
-        BLayoutControlItemModul1.ContentVisible = CType(AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Moduly.Fenrevel And pZapni
-        BLayoutControlItemMailDodaky.ContentVisible = CType(AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Moduly.Fenrevel And pZapni
+        LayoutControlItemFakturacny.ContentVisible = CType(AplikaciaData, Data.AplikaciaDataEcosun).SpolocneAppData.Moduly.Fenrevel And pZapni
+        BLayoutControlItemObj.ContentVisible = CType(AplikaciaData, Data.AplikaciaDataEcosun).SpolocneAppData.Moduly.Fenrevel And pZapni
+        LayoutControlItemUpomienkovy.ContentVisible = CType(AplikaciaData, Data.AplikaciaDataEcosun).SpolocneAppData.Moduly.Fenrevel And pZapni
+        BLayoutControlItemModul1.ContentVisible = CType(AplikaciaData, Data.AplikaciaDataEcosun).SpolocneAppData.Moduly.Fenrevel And pZapni
+        BLayoutControlItemMailDodaky.ContentVisible = CType(AplikaciaData, Data.AplikaciaDataEcosun).SpolocneAppData.Moduly.Fenrevel And pZapni
     End Sub
 
     Private Sub BLookUpPrevadzka_EditValueChanged(sender As Object, e As EventArgs) Handles BLookUpPrevadzka.EditValueChanged
