@@ -255,7 +255,7 @@ Public Class EditDopravneUTZ
         ' caption and an icon, and the text also says whether an inspection is due.
         If EditMod = ObneDor.Fw.Win.EditMod.lENMvymazat OrElse EditObjectZariadenie.PrevadzkySchopne Then
             GroupPodrobnosti.Text = "Podrobnosti"
-            GroupPodrobnosti.AppearanceGroup.ForeColor = Drawing.Color.Black
+            GroupPodrobnosti.AppearanceGroup.ForeColor = System.Drawing.Color.Black
             GroupPodrobnosti.CaptionImage = Nothing
         Else
             If EditObjectZariadenie.TrebaPrehliadku Then
@@ -263,7 +263,7 @@ Public Class EditDopravneUTZ
             Else
                 GroupPodrobnosti.Text = "Podrobnosti (neschopné prevádzky)"
             End If
-            GroupPodrobnosti.AppearanceGroup.ForeColor = Drawing.Color.Red
+            GroupPodrobnosti.AppearanceGroup.ForeColor = System.Drawing.Color.Red
             GroupPodrobnosti.CaptionImage = My.Resources.zmeskane
         End If
     End Sub
