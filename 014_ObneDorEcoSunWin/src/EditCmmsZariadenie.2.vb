@@ -8,7 +8,6 @@ Partial Public Class EditCmmsZariadenie
     Inherits _frmEditDetail
 
     Private lZarukaKoniec As DateTime = DateTime.MinValue
-    Private panelPlanUdrzby As New uPanelGridDefinicaPlanuUdrzby()
 
     Sub New()
         ' Toto volanie je vyžadované dizajnérom.

@@ -81,7 +81,7 @@ Partial Public Class EditCmmsZariadenie
         NastavZaruku()
     End Sub
 
-    Private WithEvents panelPlanUdrzby As uPanelGridDefinicaPlanuUdrzby
+    Private WithEvents panelPlanUdrzby As New uPanelGridDefinicaPlanuUdrzby()
 
     Private Sub EditCmmsZariadenie_OnPlanUdrzbyChanged() Handles panelPlanUdrzby.GridRowCountChanged
         ' Generating is allowed only while the equipment has at least one plan definition. This is

@@ -139,7 +139,6 @@ Partial Public Class EditOsobaN
         BTextEditCeleMeno.EditValue = EditObjectOsoba.CeleMenoBezFunkcie
     End Sub
 
-    Private Delegate Sub DelegateAktualizujOOPP()
     Private Sub AktualizujOOPP()
         BindingContext(EditCollection).EndCurrentEdit()
 

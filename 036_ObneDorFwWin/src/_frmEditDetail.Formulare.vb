@@ -203,10 +203,10 @@ Partial Public Class _frmEditDetail
     ''' <summary>Save and new: stores the record and goes on in the same form with a new one of the same class.</summary>
     Public Overridable Sub BarKlikNovy()
         If Not Uloz(SavedType.SaveAndNew) Then Return
-        Dim stary As Object = _editObject
+        Dim stary As Object = _objekt
         Dim staraKolekcia As Object = _editCollection
-        If _editObject Is Nothing OrElse _uow Is Nothing Then Return
-        _editObject = CType(Activator.CreateInstance(stary.GetType(), New Object() {_uow}), XPObjectObneDor)
+        If _objekt Is Nothing OrElse _uow Is Nothing Then Return
+        _objekt = CType(Activator.CreateInstance(stary.GetType(), New Object() {_uow}), XPObjectObneDor)
         _editMod = EditMod.Novy
         FormEditMod = _editMod
         SaveStatus = eSaveStatus.NotSaved
@@ -220,7 +220,7 @@ Partial Public Class _frmEditDetail
             For Each b As Binding In ch.DataBindings.Cast(Of Binding).ToList()
                 Dim novy As Object = Nothing
                 If b.DataSource Is stary Then
-                    novy = _editObject
+                    novy = _objekt
                 ElseIf staraKolekcia IsNot Nothing AndAlso b.DataSource Is staraKolekcia Then
                     novy = EditCollection
                 End If

@@ -41,7 +41,16 @@ Public Class _frmEditDetail
     Public Property SkonciBezZmien As Boolean
 
     Protected EDP As EditDetailParametre
-    Private _editObject As XPObjectObneDor
+    ''' <summary>The edited object; the forms handle its events (Handles EditObject.X).</summary>
+    Public WithEvents EditObject As XPObjectObneDor
+    Private Property _objekt As XPObjectObneDor
+        Get
+            Return EditObject
+        End Get
+        Set(value As XPObjectObneDor)
+            EditObject = value
+        End Set
+    End Property
     Private _uow As UnitOfWorkSun
     Private _editMod As EditMod = EditMod.Oprava
     Private _readOnly As Boolean
@@ -78,20 +87,20 @@ Public Class _frmEditDetail
         Select Case _editMod
             Case EditMod.Novy
                 Dim typ As Type = If(EDP.EditObjectType, EDP.EditObject?.GetType())
-                _editObject = CType(Activator.CreateInstance(typ, New Object() {_uow}), XPObjectObneDor)
+                _objekt = CType(Activator.CreateInstance(typ, New Object() {_uow}), XPObjectObneDor)
             Case EditMod.Kopia
-                _editObject = CType(Activator.CreateInstance(EDP.EditObject.GetType(), New Object() {_uow}), XPObjectObneDor)
-                KopirujHodnoty(CType(_uow.GetObjectByKey(EDP.EditObject.GetType(), EDP.EditObject.Session.GetKeyValue(EDP.EditObject)), XPObjectObneDor), _editObject)
+                _objekt = CType(Activator.CreateInstance(EDP.EditObject.GetType(), New Object() {_uow}), XPObjectObneDor)
+                KopirujHodnoty(CType(_uow.GetObjectByKey(EDP.EditObject.GetType(), EDP.EditObject.Session.GetKeyValue(EDP.EditObject)), XPObjectObneDor), _objekt)
             Case Else
                 If EDP.EditObject IsNot Nothing Then
                     If EDP.EditObject.Session Is _uow Then
-                        _editObject = CType(EDP.EditObject, XPObjectObneDor)
+                        _objekt = CType(EDP.EditObject, XPObjectObneDor)
                     Else
-                        _editObject = CType(_uow.GetObjectByKey(EDP.EditObject.GetType(), EDP.EditObject.Session.GetKeyValue(EDP.EditObject)), XPObjectObneDor)
+                        _objekt = CType(_uow.GetObjectByKey(EDP.EditObject.GetType(), EDP.EditObject.Session.GetKeyValue(EDP.EditObject)), XPObjectObneDor)
                     End If
                 End If
         End Select
-        If _editObject IsNot Nothing AndAlso (_editMod = EditMod.Novy OrElse _editMod = EditMod.Kopia) Then EditObjectCreating()
+        If _objekt IsNot Nothing AndAlso (_editMod = EditMod.Novy OrElse _editMod = EditMod.Kopia) Then EditObjectCreating()
         _readOnly = (_editMod = EditMod.Prezeranie)
         VytvorTlacidla()
     End Sub
@@ -197,16 +206,6 @@ Public Class _frmEditDetail
         BarKlikNovy()
     End Sub
 
-    ''' <summary>The edited object.</summary>
-    Public Property EditObject As XPObjectObneDor
-        Get
-            Return _editObject
-        End Get
-        Set(value As XPObjectObneDor)
-            _editObject = value
-        End Set
-    End Property
-
     Public Property EditMod As EditMod
         Get
             Return _editMod
@@ -280,10 +279,10 @@ Public Class _frmEditDetail
     ''' <summary>The edited object as a one-item XPO collection of its class, the data source the form's editors bind to.</summary>
     Public ReadOnly Property EditCollection As XPCollectionSun
         Get
-            If _editObject IsNot Nothing AndAlso (_editCollection Is Nothing OrElse _editCollection.Count = 0 OrElse _editCollection(0) IsNot _editObject) Then
-                _editCollection = New XPCollectionSun(_editObject.Session, _editObject.GetType(), False)
-                _editCollection.Add(_editObject)
-                _editCollection.DisplayableProperties = String.Join(";", DevExpress.Xpo.XPBaseCollection.GetDefaultDisplayableProperties(_editObject.ClassInfo).Cast(Of String)())
+            If _objekt IsNot Nothing AndAlso (_editCollection Is Nothing OrElse _editCollection.Count = 0 OrElse _editCollection(0) IsNot _objekt) Then
+                _editCollection = New XPCollectionSun(_objekt.Session, _objekt.GetType(), False)
+                _editCollection.Add(_objekt)
+                _editCollection.DisplayableProperties = String.Join(";", DevExpress.Xpo.XPBaseCollection.GetDefaultDisplayableProperties(_objekt.ClassInfo).Cast(Of String)())
             End If
             Return _editCollection
         End Get
@@ -301,12 +300,12 @@ Public Class _frmEditDetail
         Dim zrusit As Boolean = False
         RaiseEvent BeforeEditObjectSave(zrusit)
         If zrusit Then Return False
-        If _editObject IsNot Nothing AndAlso Not ValidaciaEditObjektu(_editObject) Then Return False
-        _editObject?.Save()
+        If _objekt IsNot Nothing AndAlso Not ValidaciaEditObjektu(_objekt) Then Return False
+        _objekt?.Save()
         ' A new record of an edited object's child grid (ChildEdit) joins that object's collection; the owner's form stores it.
         If _editMod = EditMod.Novy AndAlso EDP?.PanelGrid?.Rezim = ePanelRezim.ChildEdit AndAlso Not String.IsNullOrEmpty(EDP.DetailMember) Then
             Dim kolekcia = TryCast(TryCast(EDP.ParentObject, XPObjectObneDor)?.GetMemberValue(EDP.DetailMember), IList)
-            If kolekcia IsNot Nothing AndAlso Not kolekcia.Contains(_editObject) Then kolekcia.Add(_editObject)
+            If kolekcia IsNot Nothing AndAlso Not kolekcia.Contains(_objekt) Then kolekcia.Add(_objekt)
         End If
         If EDP Is Nothing OrElse EDP.Commit Then _uow?.CommitChanges()
         SaveStatus = eSaveStatus.Saved
@@ -314,8 +313,8 @@ Public Class _frmEditDetail
         ' The grid the form was opened from hears of the stored record (its hooks) and shows it.
         Dim panel = PanelGridParent
         If panel IsNot Nothing Then
-            If _editMod = EditMod.Novy Then panel.UdalostUlozeniaNovyZaznam(_editObject)
-            panel.VyvolajZmenaGriduZEditFormu(Me, _editObject, EDP.Commit, eSaveStatus.Saved)
+            If _editMod = EditMod.Novy Then panel.UdalostUlozeniaNovyZaznam(_objekt)
+            panel.VyvolajZmenaGriduZEditFormu(Me, _objekt, EDP.Commit, eSaveStatus.Saved)
             If EDP.Commit Then panel.RefreshGrid()
         End If
         Return True
@@ -348,7 +347,7 @@ Public Class _frmEditDetail
 
     Private Function Zdroj(ByRef vlastnost As String) As Object
         ' A path "A.B" binds to B of the object held in A.
-        Dim obj As Object = _editObject
+        Dim obj As Object = _objekt
         Dim casti = vlastnost.Split("."c)
         For i = 0 To casti.Length - 2
             If obj Is Nothing Then Exit For
@@ -359,7 +358,7 @@ Public Class _frmEditDetail
     End Function
 
     Private Sub Naviaz(ctrl As Control, vlastnostCtrl As String, vlastnost As String)
-        If ctrl Is Nothing OrElse _editObject Is Nothing Then Return
+        If ctrl Is Nothing OrElse _objekt Is Nothing Then Return
         Dim clen As String = vlastnost.TrimEnd("!"c)
         Dim obj = Zdroj(clen)
         If obj Is Nothing Then Return
@@ -436,7 +435,7 @@ Public Class _frmEditDetail
     ''' <summary>Binds the panel's rich text to a property of the object.</summary>
     Public Sub BindXpoRtfPanel(ByVal ctrl As RTFpanel, ByVal vlastnost As String)
         Dim clen As String = vlastnost
-        Dim obj = If(_editObject Is Nothing, Nothing, Zdroj(clen))
+        Dim obj = If(_objekt Is Nothing, Nothing, Zdroj(clen))
         ctrl.BindRtf(obj, clen, AplikaciaWin)
         If _readOnly Then ctrl.rtPad.ReadOnly = True
     End Sub
