@@ -8,7 +8,6 @@ Imports ObneDor.Fw.Win
 Partial Public Class parEFaktura
     Inherits _parEcoSun
 
-    Private ZobrazeneDemoPoverenia As (Id As String, Secret As String)
 
     ''' <summary>
     ''' With nacitatPoverenia False this requests a registration. With True it loads the issued

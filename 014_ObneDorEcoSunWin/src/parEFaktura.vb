@@ -91,7 +91,7 @@ Partial Public Class parEFaktura
     ''' strings, and both start as Nothing until the panel assigns them, so a read before then sees
     ''' Nothing rather than empty strings.
     ''' </summary>
-    Private ZobrazeneDemoPoverenia As (MenoDemoPouzivatela As String, HesloDemoPouzivatela As String)
+    Private ZobrazeneDemoPoverenia As (Id As String, Secret As String)
     Private TrebaObnovitDemoPoverenia As Boolean
     '******************************************************************************************************
 

@@ -7,72 +7,10 @@ Imports ObneDor.SelneRix.Data
 Imports System.ComponentModel
 Imports System.Reflection
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class parCrmXapi
-    Inherits ObneDor.SelneRix.Win._parSelneRix
+    Inherits _parSelneRix
 
-    Friend WithEvents layDaktelaLogDetailDatum As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents SimpleLabelItem5 As DevExpress.XtraLayout.SimpleLabelItem
-    Friend WithEvents BTabbedGroup1 As ObneDor.Fw.Win.bTabbedGroup
-    Friend WithEvents BLayoutControlGroupDaktela As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents BEmptySpaceItem9 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem10 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BLayoutControlGroupXapi As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents BLayoutControlGroupYeaster As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents BEmptySpaceItem12 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem11 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BImageComboBoxEditUstredne As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BLayoutControlItemUstredne As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents SimpleSeparator2 As DevExpress.XtraLayout.SimpleSeparator
-    Friend WithEvents SimpleSeparator3 As DevExpress.XtraLayout.SimpleSeparator
-    Friend WithEvents SimpleSeparator4 As DevExpress.XtraLayout.SimpleSeparator
-    Friend WithEvents BEmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents SimpleLabelItem6 As DevExpress.XtraLayout.SimpleLabelItem
-    Friend WithEvents BTextEditYeasterURL As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BLayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BTextEditYeasterHeslo As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BTextEditYeasterMeno As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BTextEditYeasterPort As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BLayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BTextEditYeasterCdrURL As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents SimpleLabelItem7 As DevExpress.XtraLayout.SimpleLabelItem
-    Friend WithEvents BLayoutControlItem9 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BTextEditYeasterCdrHeslo As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BTextEditYeasterCdrMeno As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BTextEditYeasterCdrPort As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BLayoutControlItem10 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BSimpleButton1 As ObneDor.Fw.Win.bSimpleButton
-    Friend WithEvents BEmptySpaceItem8 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BLayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BDateEditYeastar As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BLayoutControlItem14 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BEmptySpaceItem7 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents SimpleLabelItem8 As DevExpress.XtraLayout.SimpleLabelItem
-    Friend WithEvents BCheckEditYeastarSledovatZmeskaneHovory As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditYeastarZapisovatDoVykazu As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditYeastarOknoPoZlozeni As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditYeastarPopupOkno As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BLayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItem16 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItem17 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItem18 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BEmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem13 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents SimpleSeparator5 As DevExpress.XtraLayout.SimpleSeparator
-    Friend WithEvents SimpleSeparator6 As DevExpress.XtraLayout.SimpleSeparator
-    Friend WithEvents BCalcEditYeastarRefreshInterval As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BLayoutControlItem19 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLabelControl1 As ObneDor.Fw.Win.bLabelControl
-    Friend WithEvents BLayoutControlItem20 As ObneDor.Fw.Win.bLayoutControlItem
 
     ''' <summary>
     ''' The combo box can only be filled after InitializeComponent, because that call creates

@@ -7,60 +7,10 @@ Imports DevExpress.XtraLayout
 Imports DevExpress.XtraLayout.Utils
 Imports DevExpress.Utils
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class parEFaktura
-    Inherits ObneDor.SelneRix.Win._parSelneRix
+    Inherits _parSelneRix
 
-    Friend WithEvents BLayoutControlMain As ObneDor.Fw.Win.bLayoutControl
-    Friend WithEvents BCheckEditEfaktura As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditDemoIbaOdosielanie As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditDemoTestovaciRezim As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditEFakturyPrijimat As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditEFakturyOdosielat As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BLayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents btnDemoNacitatPoverenia As ObneDor.Fw.Win.bSimpleButton
-    Friend WithEvents BTextEditDemoUcetPass As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BTextEditDemoUcet As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents layDemoUcet As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layDemoNacitatPoverenia As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BEmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BSpinEditNotifikaciaIntervalMinut As ObneDor.Fw.Win.bSpinEdit
-    Friend WithEvents BTextEditNotifikacneMaily As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents layVytvoritUlohuUpozornenia As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BSpinEditAutoPrijatieImportIntervalMinut As ObneDor.Fw.Win.bSpinEdit
-    Friend WithEvents BCheckEditAutoImportKartyHladatPodlaCislaKartyPartnera As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditAutoImportovatEFaktury As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditAutoPrijimatEFaktury As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditAutoImportNazovPolozkyPodlaXml As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditAutoImportZakladatKarty As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents layVytvoritUlohuPrijatiaAImportu As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BTimeEditAutoOdosielanieCas As ObneDor.Fw.Win.bTimeEdit
-    Friend WithEvents BCheckEditAutoOdosielanieCisloKarty As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditAutoOdosielaniePrilohyDokladu As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditAutoOdosielaniePrepisatDatumVystavenia As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditAutoOdosielaniePosunutSplatnost As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BSpinEditAutoOdosielaniePocetDni As ObneDor.Fw.Win.bSpinEdit
-    Friend WithEvents BCheckEditAutoOdosielaniePreddavkoveFaktury As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditAutoOdosielanieFaktury As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents layVytvoritUlohuOdosielania As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BEmptySpaceItemLinkWebinar As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItemLinkDokumentacia As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem22 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItemSkontrolujCiSomRegistrovany As Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItemZaregistrujeteMaPrveho As Fw.Win.bEmptySpaceItem
-    Friend WithEvents BLookUpEditTypSchvalovania As Fw.Win.bLookUpEdit
-    Friend WithEvents layTypSchvalovania As Fw.Win.bLayoutControlItem
-    Friend WithEvents BEmptySpaceItemTypSchvalovania As Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItemCennik As Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItemFaQ As Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItemLinkPrezentacia As Fw.Win.bEmptySpaceItem
-
-    Private SchvalovanieNastavenia As tNastaveniaSelneRixGlobal
-    Private AktualizujemSchvalovanie As Boolean
-    Private ObnovujemLayoutSchvalovania As Boolean
-    Private ObnovaSchvalovaniaNaplanovana As Boolean
-    Private ObnovitDemoTlacidloPoLayoutu As Boolean
 
     Private Sub OnFormLoad(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' In the designer, bindings and link setup are skipped.
@@ -334,7 +284,6 @@ Partial Public Class parEFaktura
         AktualizujViditelnostSchvalovania()
     End Sub
 
-    Private ZobrazeneDemoPoverenia As (ClientId As String, ClientSecret As String)
 
 
 End Class

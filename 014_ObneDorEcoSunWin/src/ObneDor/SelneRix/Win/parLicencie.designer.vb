@@ -1,5 +1,5 @@
 Imports ObneDor.EcoSun.Win
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Class parLicencie
     Inherits _parSelneRix
 

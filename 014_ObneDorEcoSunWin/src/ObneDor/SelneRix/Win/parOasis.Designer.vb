@@ -9,7 +9,7 @@ Imports DevExpress.XtraGrid.Views.BandedGrid
 Imports ObneDor.SelneRix.Data.Attributes
 Imports ObneDor.Fw.Win
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class parOasis
     Inherits _parSelneRix
 

@@ -7,16 +7,10 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Base
 Imports ObneDor.SelneRix.Data
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class parOasis
     Inherits _parSelneRix
 
-    Friend WithEvents BCheckedComboBoxEditPovoleneTypyPE As ObneDor.Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents SimpleLabelItem7 As DevExpress.XtraLayout.SimpleLabelItem
-    Friend WithEvents EmptySpaceItem17 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents BLookUpEditXnoProfilVahy As ObneDor.Fw.Win.bLookUpEditXno
-    Friend WithEvents BLayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents SimpleLabelItemMasovyroba As DevExpress.XtraLayout.SimpleLabelItem
 
     Public Sub New(ByVal lParamParSelneRix As ParamParSelneRix)
         MyBase.New(lParamParSelneRix)

@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Win
 Namespace Global.ObneDor.SelneRix.Win
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class parPeriferiaMartesNT
-    Inherits ObneDor.SelneRix.Win._parSelneRix
+    Inherits _parSelneRix
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

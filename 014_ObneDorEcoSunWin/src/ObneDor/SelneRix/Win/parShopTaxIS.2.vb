@@ -6,17 +6,11 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 Imports TaxisDrvAPI
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class parShopTaxIS
   Inherits _parSelneRix
 
-  Friend WithEvents BCheckEditZapnutPlatbyQrKod As Fw.Win.bCheckEdit
-  Friend WithEvents BLookUpEditKverkomTypOverenia As Fw.Win.bLookUpEdit
-  Friend WithEvents BLookUpEditKverkomVystup As Fw.Win.bLookUpEdit
-  Friend WithEvents BLookUpEditKverkomVerziaPlatby As Fw.Win.bLookUpEdit
-  Friend WithEvents btnVlozitNastaveniaDoRasConfigu As Fw.Win.bSimpleButton
 
-  Public Delegate Sub InvokeDelegateCesta(Cesta As String)
 
   ''' <summary>
   ''' One handler covers every QR-payment field. The checks run in a fixed order, and the first one

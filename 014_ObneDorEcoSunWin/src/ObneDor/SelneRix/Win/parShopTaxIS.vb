@@ -5,21 +5,10 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Win
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class parShopTaxIS
     Inherits _parSelneRix
 
-    Friend WithEvents layKverkomOveritPrijatiePriUzatvarani As bLayoutControlItem
-    Friend WithEvents BTextEditStandardLog As bTextEdit
-    Friend WithEvents layStandardLog As bLayoutControlItem
-    Friend WithEvents BEmptySpaceItemKverkomDocsLink As bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem11 As bEmptySpaceItem
-    Friend WithEvents BLookUpEditKverkomTypPlatby As bLookUpEdit
-    Friend WithEvents layKverkomTypPlatby As bLayoutControlItem
-    Friend WithEvents BEmptySpaceItem8 As bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItemKverkomSkocitNaCastDokumentaciePodlaMojichNastaveni As bEmptySpaceItem
-    Friend WithEvents BSimpleButtonZobrazHesloDkp As bSimpleButton
-    Friend WithEvents layDkpHesloZobrazBtn As bLayoutControlItem
 
     ''' <summary>
     ''' Both paths are rebuilt on every read, so a change of TaxISRasDir takes effect without
@@ -45,9 +34,6 @@ Partial Public Class parShopTaxIS
         ' Pridajte všetok inicializačný kód po volaní InitializeComponent().
     End Sub
 
-    Dim formNacitany As Boolean = False
-    Dim jeRasInstalovanieEnabledRespJeRasNaLokale As Boolean = False
-    Dim _manualnaZmenaZapnutPlatbyQrKod As Boolean = False
 
     Public Overrides Function Validator() As Boolean
         ' Paths of 100 characters or more are replaced with the default and a warning is shown.
