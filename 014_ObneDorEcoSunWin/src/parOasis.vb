@@ -29,19 +29,19 @@ Partial Public Class parOasis : Inherits ObneDor.EcoSun.Win._parEcoSun
     ''' again to restore a level.
     ''' </summary>
     Public Shared Sub odstranNePouzivaneCeny(ByVal BImageComboBoxEdit As Fw.Win.bImageComboBoxEdit, ByVal lGlobalOasis As tNastaveniaOasisGlobal)
-        odstranzZoznamuAk(lGlobalOasis.CharakterCeny1, eCenoveHladiny.L1, BImageComboBoxEdit)
-        odstranzZoznamuAk(lGlobalOasis.CharakterCeny2, eCenoveHladiny.L2, BImageComboBoxEdit)
-        odstranzZoznamuAk(lGlobalOasis.CharakterCeny3, eCenoveHladiny.L3, BImageComboBoxEdit)
-        odstranzZoznamuAk(lGlobalOasis.CharakterCeny4, eCenoveHladiny.L4, BImageComboBoxEdit)
-        odstranzZoznamuAk(lGlobalOasis.CharakterCeny5, eCenoveHladiny.L5, BImageComboBoxEdit)
-        odstranzZoznamuAk(lGlobalOasis.CharakterCeny6, eCenoveHladiny.L6, BImageComboBoxEdit)
-        odstranzZoznamuAk(lGlobalOasis.CharakterCeny7, eCenoveHladiny.L7, BImageComboBoxEdit)
-        odstranzZoznamuAk(lGlobalOasis.CharakterCeny8, eCenoveHladiny.L8, BImageComboBoxEdit)
+        odstranzZoznamuAk(lGlobalOasis.CharakterCeny1, eCenoveHladiny.Cena_1, BImageComboBoxEdit)
+        odstranzZoznamuAk(lGlobalOasis.CharakterCeny2, eCenoveHladiny.Cena_2, BImageComboBoxEdit)
+        odstranzZoznamuAk(lGlobalOasis.CharakterCeny3, eCenoveHladiny.Cena_3, BImageComboBoxEdit)
+        odstranzZoznamuAk(lGlobalOasis.CharakterCeny4, eCenoveHladiny.Cena_4, BImageComboBoxEdit)
+        odstranzZoznamuAk(lGlobalOasis.CharakterCeny5, eCenoveHladiny.Cena_5, BImageComboBoxEdit)
+        odstranzZoznamuAk(lGlobalOasis.CharakterCeny6, eCenoveHladiny.Cena_6, BImageComboBoxEdit)
+        odstranzZoznamuAk(lGlobalOasis.CharakterCeny7, eCenoveHladiny.Cena_7, BImageComboBoxEdit)
+        odstranzZoznamuAk(lGlobalOasis.CharakterCeny8, eCenoveHladiny.Cena_8, BImageComboBoxEdit)
 
     End Sub
 
     Private Shared Sub odstranzZoznamuAk(ByVal leCharakterCeny As eCharakterCeny, ByVal leCenoveHladiny As eCenoveHladiny, ByVal BImageComboBoxEdit1 As Fw.Win.bImageComboBoxEdit)
-        If leCharakterCeny = eCharakterCeny.Nepouziva_Sa Then
+        If leCharakterCeny = eCharakterCeny.Nepoužívať Then
             BImageComboBoxEdit1.OdstranItem(leCenoveHladiny)
         End If
 

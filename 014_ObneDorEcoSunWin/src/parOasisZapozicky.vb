@@ -37,10 +37,10 @@ Public Class parOasisZapozicky
         SetParams(BImageComboBoxEditVydajZaCenu, NastaveniaOasisGlobal, "ZapozicneDenZaCenu", GetType(eAkaCenaTyp))
         parOasis.odstranNePouzivaneCeny(BImageComboBoxEditVydajZaCenu, NastaveniaOasisGlobal)
         ' These four price types are never offered for daily lending charges.
-        BImageComboBoxEditVydajZaCenu.OdstranItem(eAkaCenaTyp.OblacenieVlastnaSamoochrana)
-        BImageComboBoxEditVydajZaCenu.OdstranItem(eAkaCenaTyp.CestovnePaus)
-        BImageComboBoxEditVydajZaCenu.OdstranItem(eAkaCenaTyp.Nahradne)
-        BImageComboBoxEditVydajZaCenu.OdstranItem(eAkaCenaTyp.Zaloha)
+        BImageComboBoxEditVydajZaCenu.OdstranItem(eAkaCenaTyp.Nákupná)
+        BImageComboBoxEditVydajZaCenu.OdstranItem(eAkaCenaTyp.NákupnáON)
+        BImageComboBoxEditVydajZaCenu.OdstranItem(eAkaCenaTyp.Skladová)
+        BImageComboBoxEditVydajZaCenu.OdstranItem(eAkaCenaTyp.Kalkulačná)
         OznacGlobalnePrvky(BLayoutControlMain)
     End Sub
 End Class

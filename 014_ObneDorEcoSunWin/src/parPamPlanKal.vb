@@ -51,18 +51,18 @@ Public Class parPamPlanKal
         BImageComboBoxEditFarba3.DataBindings.Add(New Binding("EditValue", NastaveniaUzivatel, tNastaveniaEcoSunUzivatel.Fields.PamSmenaFarba3.PropertyName, True))
 
         SetParams(BEnumGridLookUpEditDochSystem, NastaveniaPamGlobal, "DochadzkovySystem", GetType(enumDochadzkovySystem))
-        BButtonEditImportDochadzky.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, tNastaveniaEcoSun.Fields.AdresaImportuDoch.PropertyName, True))
+        BButtonEditImportDochadzky.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, NameOf(tNastaveniaPamGlobal.AdresaImportuDoch), True))
 
         BCheckEditVyhodnocujPamDochadzku.Text = My.Resources.NastaveniaparPamPlanKalVlastnaEvidenciaDochadzky
-        BCheckEditVyhodnocujPamDochadzku.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, tNastaveniaEcoSun.Fields.VyhodnocovatDochadzku.PropertyName, True))
+        BCheckEditVyhodnocujPamDochadzku.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, NameOf(tNastaveniaPamGlobal.VyhodnocovatDochadzku), True))
 
-        BCheckEditExportovatKredit7.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, tNastaveniaEcoSun.Fields.ExportKredit7.PropertyName, True))
-        BButtonEditCestaKredit7.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, tNastaveniaEcoSun.Fields.CestaPreKredit7.PropertyName, True))
+        BCheckEditExportovatKredit7.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, NameOf(tNastaveniaPamGlobal.ExportKredit7), True))
+        BButtonEditCestaKredit7.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, NameOf(tNastaveniaPamGlobal.CestaPreKredit7), True))
 
-        BTimeEditZaciatokSmeny0.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, tNastaveniaEcoSun.Fields.ZaciatokSmeny0.PropertyName, True))
-        BTimeEditZaciatokSmeny1.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, tNastaveniaEcoSun.Fields.ZaciatokSmeny1.PropertyName, True))
-        BTimeEditZaciatokSmeny2.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, tNastaveniaEcoSun.Fields.ZaciatokSmeny2.PropertyName, True))
-        BTimeEditZaciatokSmeny3.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, tNastaveniaEcoSun.Fields.ZaciatokSmeny3.PropertyName, True))
+        BTimeEditZaciatokSmeny0.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, NameOf(tNastaveniaPamGlobal.ZaciatokSmeny0), True))
+        BTimeEditZaciatokSmeny1.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, NameOf(tNastaveniaPamGlobal.ZaciatokSmeny1), True))
+        BTimeEditZaciatokSmeny2.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, NameOf(tNastaveniaPamGlobal.ZaciatokSmeny2), True))
+        BTimeEditZaciatokSmeny3.DataBindings.Add(New Binding("EditValue", NastaveniaPamGlobal, NameOf(tNastaveniaPamGlobal.ZaciatokSmeny3), True))
 
         OznacGlobalnePrvky(Me.BLayoutControl1)
 #End If

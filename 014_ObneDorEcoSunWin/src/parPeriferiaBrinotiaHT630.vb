@@ -84,45 +84,45 @@ Partial Public Class parPeriferiaBrinotiaHT630
     Private Sub OdstranNepouzivaneCeny(ByVal pPrvok As bImageComboBoxEdit)
 
         ' Each of the eight prices is offered only if the global settings mark it as used.
-        If NastaveniaOasisGlobal.CharakterCeny1 = Data.eCharakterCeny.cgNepouzita Then
-            pPrvok.OdstranItem(Data.eAkaCenaTyp.cgCena1)
+        If NastaveniaOasisGlobal.CharakterCeny1 = Data.eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(Data.eAkaCenaTyp.Cena_1)
         End If
 
-        If NastaveniaOasisGlobal.CharakterCeny2 = Data.eCharakterCeny.cgNepouzita Then
-            pPrvok.OdstranItem(Data.eAkaCenaTyp.cgCena2)
+        If NastaveniaOasisGlobal.CharakterCeny2 = Data.eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(Data.eAkaCenaTyp.Cena_2)
         End If
 
-        If NastaveniaOasisGlobal.CharakterCeny3 = Data.eCharakterCeny.cgNepouzita Then
-            pPrvok.OdstranItem(Data.eAkaCenaTyp.cgCena3)
+        If NastaveniaOasisGlobal.CharakterCeny3 = Data.eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(Data.eAkaCenaTyp.Cena_3)
         End If
 
-        If NastaveniaOasisGlobal.CharakterCeny4 = Data.eCharakterCeny.cgNepouzita Then
-            pPrvok.OdstranItem(Data.eAkaCenaTyp.cgCena4)
+        If NastaveniaOasisGlobal.CharakterCeny4 = Data.eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(Data.eAkaCenaTyp.Cena_4)
         End If
 
-        If NastaveniaOasisGlobal.CharakterCeny5 = Data.eCharakterCeny.cgNepouzita Then
-            pPrvok.OdstranItem(Data.eAkaCenaTyp.cgCena5)
+        If NastaveniaOasisGlobal.CharakterCeny5 = Data.eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(Data.eAkaCenaTyp.Cena_5)
         End If
 
-        If NastaveniaOasisGlobal.CharakterCeny6 = Data.eCharakterCeny.cgNepouzita Then
-            pPrvok.OdstranItem(Data.eAkaCenaTyp.cgCena6)
+        If NastaveniaOasisGlobal.CharakterCeny6 = Data.eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(Data.eAkaCenaTyp.Cena_6)
         End If
 
-        If NastaveniaOasisGlobal.CharakterCeny7 = Data.eCharakterCeny.cgNepouzita Then
-            pPrvok.OdstranItem(Data.eAkaCenaTyp.cgCena7)
+        If NastaveniaOasisGlobal.CharakterCeny7 = Data.eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(Data.eAkaCenaTyp.Cena_7)
         End If
 
-        If NastaveniaOasisGlobal.CharakterCeny8 = Data.eCharakterCeny.cgNepouzita Then
-            pPrvok.OdstranItem(Data.eAkaCenaTyp.cgCena8)
+        If NastaveniaOasisGlobal.CharakterCeny8 = Data.eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(Data.eAkaCenaTyp.Cena_8)
         End If
 
         ' These summary price types are always removed, so only a single concrete price, Cena1 to
         ' Cena8, can be chosen.
-        pPrvok.OdstranItem(Data.eAkaCenaTyp.cgBezCeny)
-        pPrvok.OdstranItem(Data.eAkaCenaTyp.cgChydajucaCena)
-        pPrvok.OdstranItem(Data.eAkaCenaTyp.cgVsetkyCeny)
+        pPrvok.OdstranItem(Data.eAkaCenaTyp.Nákupná)
+        pPrvok.OdstranItem(Data.eAkaCenaTyp.NákupnáON)
+        pPrvok.OdstranItem(Data.eAkaCenaTyp.Skladová)
 
-        pPrvok.OdstranItem(Data.eAkaCenaTyp.cgNizsiaZCien)
+        pPrvok.OdstranItem(Data.eAkaCenaTyp.Kalkulačná)
 
     End Sub
 

@@ -80,36 +80,36 @@ Public Class parPeriferiaBrinotiaHT682
     ''' device is not offered.
     ''' </summary>
     Private Sub OdstranNepouzivaneCeny(pPrvok As bImageComboBoxEdit)
-        If NastaveniaOasisGlobal.CharakterCeny1 = eCharakterCeny.CenaSpotrebiteska Then
-            pPrvok.OdstranItem(eAkaCenaTyp.Predajna)
+        If NastaveniaOasisGlobal.CharakterCeny1 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eAkaCenaTyp.Cena_1)
         End If
-        If NastaveniaOasisGlobal.CharakterCeny2 = eCharakterCeny.CenaSpotrebiteska Then
-            pPrvok.OdstranItem(eAkaCenaTyp.Partnerska)
+        If NastaveniaOasisGlobal.CharakterCeny2 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eAkaCenaTyp.Cena_2)
         End If
-        If NastaveniaOasisGlobal.CharakterCeny3 = eCharakterCeny.CenaSpotrebiteska Then
-            pPrvok.OdstranItem(eAkaCenaTyp.TypCeny3)
+        If NastaveniaOasisGlobal.CharakterCeny3 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eAkaCenaTyp.Cena_3)
         End If
-        If NastaveniaOasisGlobal.CharakterCeny4 = eCharakterCeny.CenaSpotrebiteska Then
-            pPrvok.OdstranItem(eAkaCenaTyp.TypCeny4)
-        End If
-
-        If NastaveniaOasisGlobal.CharakterCeny5 = eCharakterCeny.CenaSpotrebiteska Then
-            pPrvok.OdstranItem(eAkaCenaTyp.TypCeny5)
-        End If
-        If NastaveniaOasisGlobal.CharakterCeny6 = eCharakterCeny.CenaSpotrebiteska Then
-            pPrvok.OdstranItem(eAkaCenaTyp.TypCeny6)
-        End If
-        If NastaveniaOasisGlobal.CharakterCeny7 = eCharakterCeny.CenaSpotrebiteska Then
-            pPrvok.OdstranItem(eAkaCenaTyp.TypCeny7)
-        End If
-        If NastaveniaOasisGlobal.CharakterCeny8 = eCharakterCeny.CenaSpotrebiteska Then
-            pPrvok.OdstranItem(eAkaCenaTyp.TypCeny8)
+        If NastaveniaOasisGlobal.CharakterCeny4 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eAkaCenaTyp.Cena_4)
         End If
 
-        pPrvok.OdstranItem(eAkaCenaTyp.ManualPostup)
-        pPrvok.OdstranItem(eAkaCenaTyp.CenaPosledneho_nakupu)
-        pPrvok.OdstranItem(eAkaCenaTyp.Zakladna)
-        pPrvok.OdstranItem(eAkaCenaTyp.CenaSpotrebiteska)
+        If NastaveniaOasisGlobal.CharakterCeny5 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eAkaCenaTyp.Cena_5)
+        End If
+        If NastaveniaOasisGlobal.CharakterCeny6 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eAkaCenaTyp.Cena_6)
+        End If
+        If NastaveniaOasisGlobal.CharakterCeny7 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eAkaCenaTyp.Cena_7)
+        End If
+        If NastaveniaOasisGlobal.CharakterCeny8 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eAkaCenaTyp.Cena_8)
+        End If
+
+        pPrvok.OdstranItem(eAkaCenaTyp.Nákupná)
+        pPrvok.OdstranItem(eAkaCenaTyp.NákupnáON)
+        pPrvok.OdstranItem(eAkaCenaTyp.Skladová)
+        pPrvok.OdstranItem(eAkaCenaTyp.Kalkulačná)
     End Sub
 
     Private Sub BCheckEditKumulovat_EditValueChanged(sender As Object, e As EventArgs) Handles BCheckEditKumulovat.EditValueChanged

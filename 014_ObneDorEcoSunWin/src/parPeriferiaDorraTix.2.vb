@@ -27,26 +27,26 @@ Partial Public Class parPeriferiaDorraTix
         XPCollectionSklad1.Sorting = New SortingCollection(New SortProperty(tSklad.COLUMNNAME_Cislo, DevExpress.Xpo.DB.SortingDirection.Ascending))
 
         '### GUI Prvky databazovych obektov
-        BButtonEditAdresar.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixAdresar, True))
+        BButtonEditAdresar.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixAdresar), True))
 
         BindImageComboBoxEditEnum(BImageComboBoxEditCena, GetType(eAkaCenaTyp), FieldName_AndroidDorraTixCena, NastaveniaPocitac, False)
         BindImageComboBoxEditEnum(BImageComboBoxEditKluc, GetType(eKlucovePole), FieldName_AndroidDorraTixKlucovePole, NastaveniaPocitac, False)
 
-        BCheckEditAutomatika.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixAutomatika, True))
-        BCheckEditAutomatikaExport.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixAutomatikaExport, True))
+        BCheckEditAutomatika.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixAutomatika), True))
+        BCheckEditAutomatikaExport.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixAutomatikaExport), True))
         ' Enabled from the stored value at load, so automatic export can only be edited when
         ' automatic import is on.
         BCheckEditAutomatikaExport.Enabled = NastaveniaPocitac.AndroidDorraTixAutomatika
 
-        BCheckEditKumulovat.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixKumulovat, True))
-        BCheckEditKumulovatDalsieMJ.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixKumulovatDalsieMJ, True))
+        BCheckEditKumulovat.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixKumulovat), True))
+        BCheckEditKumulovatDalsieMJ.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixKumulovatDalsieMJ), True))
         ' Enabled from the stored value at load. BCheckEditKumulovat_EditValueChanged keeps it in
         ' step afterwards.
         BCheckEditKumulovatDalsieMJ.Enabled = NastaveniaPocitac.AndroidDorraTixKumulovat
 
-        BCheckEditKontrolaViacZariadeni.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixKontrolaViacZariadeni, True))
-        BCheckEditDokladyExportNeskladove.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixDokladyExportNeskladove, True))
-        BCheckEditZoznamyAktualizovatSklad.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixZoznamyAktualizovatSklad, True))
+        BCheckEditKontrolaViacZariadeni.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixKontrolaViacZariadeni), True))
+        BCheckEditDokladyExportNeskladove.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixDokladyExportNeskladove), True))
+        BCheckEditZoznamyAktualizovatSklad.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixZoznamyAktualizovatSklad), True))
 
         ' Runs after the price editor is bound. It trims the list to the price levels in use.
         OdstranNepouzivaneCeny(BImageComboBoxEditCena)
@@ -56,7 +56,7 @@ Partial Public Class parPeriferiaDorraTix
         BCheckedComboBoxEditSklady.Properties.DataSource = XPCollectionSklad1
         BCheckedComboBoxEditSklady.Properties.ValueMember = "Oid"
         BCheckedComboBoxEditSklady.Properties.DisplayMember = tSklad.COLUMNNAME_CisloNazov
-        BCheckedComboBoxEditSklady.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixSklady, True))
+        BCheckedComboBoxEditSklady.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixSklady), True))
         ' Makes the check marks match the bound value just added.
         BCheckedComboBoxEditSklady.RefreshEditValue()
 
@@ -66,55 +66,55 @@ Partial Public Class parPeriferiaDorraTix
         ' The code-list checklist is not data-bound. Its state is copied in here and written back
         ' by BindujCiselnikyDoDB.
         BindujCiselnikyZDB()
-        BindujPohyb(BLookUpEditVydajTypDokladu, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixTypVydaj, eTpoh.Vydaj)
-        BCheckEditVydajTypDokladuFa.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixTypVydajFa, True))
+        BindujPohyb(BLookUpEditVydajTypDokladu, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypVydaj), eTpoh.Vydaj)
+        BCheckEditVydajTypDokladuFa.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypVydajFa), True))
 
-        BindImageComboBoxEditEnum(BImageComboBoxEditVydajVPH1, GetType(eAndroidDorratixVolitelnePoleHlavicka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPH1Vydaj, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditVydajVPH2, GetType(eAndroidDorratixVolitelnePoleHlavicka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPH2Vydaj, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditVydajVPP1, GetType(eAndroidDorratixVolitelnePolePolozka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPP1Vydaj, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditVydajVPP2, GetType(eAndroidDorratixVolitelnePolePolozka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPP2Vydaj, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditVydajVPP3, GetType(eAndroidDorratixVolitelnePolePolozka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPP3Vydaj, NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditVydajVPH1, GetType(eAndroidDorratixVolitelnePoleHlavicka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPH1Vydaj), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditVydajVPH2, GetType(eAndroidDorratixVolitelnePoleHlavicka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPH2Vydaj), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditVydajVPP1, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP1Vydaj), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditVydajVPP2, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP2Vydaj), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditVydajVPP3, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP3Vydaj), NastaveniaPocitac, False)
 
-        BindujPohyb(BLookUpEditPrijemTypDokladu, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixTypPrijem, eTpoh.Prijem)
-        BCheckEditPrijemTypDokladuFa.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixTypPrijemFa, True))
+        BindujPohyb(BLookUpEditPrijemTypDokladu, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypPrijem), eTpoh.Prijem)
+        BCheckEditPrijemTypDokladuFa.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypPrijemFa), True))
 
-        BindImageComboBoxEditEnum(BImageComboBoxEditPrijemVPH1, GetType(eAndroidDorratixVolitelnePoleHlavicka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPH1Prijem, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditPrijemVPH2, GetType(eAndroidDorratixVolitelnePoleHlavicka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPH2Prijem, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditPrijemVPP1, GetType(eAndroidDorratixVolitelnePolePolozka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPP1Prijem, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditPrijemVPP2, GetType(eAndroidDorratixVolitelnePolePolozka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPP2Prijem, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditPrijemVPP3, GetType(eAndroidDorratixVolitelnePolePolozka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPP3Prijem, NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditPrijemVPH1, GetType(eAndroidDorratixVolitelnePoleHlavicka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPH1Prijem), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditPrijemVPH2, GetType(eAndroidDorratixVolitelnePoleHlavicka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPH2Prijem), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditPrijemVPP1, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP1Prijem), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditPrijemVPP2, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP2Prijem), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditPrijemVPP3, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP3Prijem), NastaveniaPocitac, False)
 
         ' Only the order movement has its own warehouse setting. Transfer and inventory have no
         ' invoice checkbox.
-        BindujPohyb(BLookUpEditObjTypDokladu, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixTypObjD, eTpoh.ObjD)
-        BCheckEditObjTypDokladuPFa.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixTypObjDPFa, True))
+        BindujPohyb(BLookUpEditObjTypDokladu, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypObjD), eTpoh.ObjD)
+        BCheckEditObjTypDokladuPFa.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypObjDPFa), True))
 
         BLookUpEditObjSklad.Properties.DisplayMember = tSklad.COLUMNNAME_Cislo
         BLookUpEditObjSklad.Properties.ValueMember = tSklad.COLUMNNAME_Cislo
         ' OnPropertyChanged writes the warehouse number into the settings as soon as the selection
         ' changes, not only when the editor is validated.
-        BLookUpEditObjSklad.DataBindings.Add("EditValue", NastaveniaPocitac, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixSkladObjD, True, DataSourceUpdateMode.OnPropertyChanged)
+        BLookUpEditObjSklad.DataBindings.Add("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixSkladObjD), True, DataSourceUpdateMode.OnPropertyChanged)
         BLookUpEditObjSklad.Properties.DataSource = XPCollectionSklad
 
-        BindImageComboBoxEditEnum(BImageComboBoxEditObjVPH1, GetType(eAndroidDorratixVolitelnePoleHlavicka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPH1ObjD, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditObjVPH2, GetType(eAndroidDorratixVolitelnePoleHlavicka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPH2ObjD, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditObjVPP1, GetType(eAndroidDorratixVolitelnePolePolozka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPP1ObjD, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditObjVPP2, GetType(eAndroidDorratixVolitelnePolePolozka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPP2ObjD, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditObjVPP3, GetType(eAndroidDorratixVolitelnePolePolozka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPP3ObjD, NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditObjVPH1, GetType(eAndroidDorratixVolitelnePoleHlavicka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPH1ObjD), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditObjVPH2, GetType(eAndroidDorratixVolitelnePoleHlavicka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPH2ObjD), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditObjVPP1, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP1ObjD), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditObjVPP2, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP2ObjD), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditObjVPP3, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP3ObjD), NastaveniaPocitac, False)
 
-        BindujPohyb(BLookUpEditPrevTypDokladu, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixTypPrev, eTpoh.Prevod)
-        BindImageComboBoxEditEnum(BImageComboBoxEditPrevVPH1, GetType(eAndroidDorratixVolitelnePoleHlavicka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPH1Prev, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditPrevVPH2, GetType(eAndroidDorratixVolitelnePoleHlavicka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPH2Prev, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditPrevVPP1, GetType(eAndroidDorratixVolitelnePolePolozka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPP1Prev, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditPrevVPP2, GetType(eAndroidDorratixVolitelnePolePolozka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPP2Prev, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditPrevVPP3, GetType(eAndroidDorratixVolitelnePolePolozka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPP3Prev, NastaveniaPocitac, False)
+        BindujPohyb(BLookUpEditPrevTypDokladu, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypPrev), eTpoh.Prevod)
+        BindImageComboBoxEditEnum(BImageComboBoxEditPrevVPH1, GetType(eAndroidDorratixVolitelnePoleHlavicka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPH1Prev), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditPrevVPH2, GetType(eAndroidDorratixVolitelnePoleHlavicka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPH2Prev), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditPrevVPP1, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP1Prev), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditPrevVPP2, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP2Prev), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditPrevVPP3, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP3Prev), NastaveniaPocitac, False)
 
-        BindujPohyb(BLookUpEditInvTypDokladu, tNastaveniaEcoSunPocitac.FieldName_AndroidDorraTixTypInv, eTpoh.Inv)
-        BindImageComboBoxEditEnum(BImageComboBoxEditInvVPH1, GetType(eAndroidDorratixVolitelnePoleHlavicka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPH1Inv, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditInvVPH2, GetType(eAndroidDorratixVolitelnePoleHlavicka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPH2Inv, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditInvVPP1, GetType(eAndroidDorratixVolitelnePolePolozka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPP1Inv, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditInvVPP2, GetType(eAndroidDorratixVolitelnePolePolozka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPP2Inv, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditInvVPP3, GetType(eAndroidDorratixVolitelnePolePolozka), tNastaveniaEcoSunPocitac.FieldName_AndroidDorratixVPP3Inv, NastaveniaPocitac, False)
+        BindujPohyb(BLookUpEditInvTypDokladu, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypInv), eTpoh.Inv)
+        BindImageComboBoxEditEnum(BImageComboBoxEditInvVPH1, GetType(eAndroidDorratixVolitelnePoleHlavicka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPH1Inv), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditInvVPH2, GetType(eAndroidDorratixVolitelnePoleHlavicka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPH2Inv), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditInvVPP1, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP1Inv), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditInvVPP2, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP2Inv), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditInvVPP3, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP3Inv), NastaveniaPocitac, False)
 
         '### GUI Prvky databazovych obektov - koniec
 
@@ -210,18 +210,18 @@ Partial Public Class parPeriferiaDorraTix
     ''' </summary>
     Private Sub OdstranNepouzivaneCeny(ByVal pPrvok As bImageComboBoxEdit)
 
-        If NastaveniaOasisGlobal.CharakterCeny1 = eCharakterCeny.NeplatnaCena Then pPrvok.OdstranItem(eAkaCenaTyp.Cena01)
-        If NastaveniaOasisGlobal.CharakterCeny2 = eCharakterCeny.NeplatnaCena Then pPrvok.OdstranItem(eAkaCenaTyp.Cena02)
-        If NastaveniaOasisGlobal.CharakterCeny3 = eCharakterCeny.NeplatnaCena Then pPrvok.OdstranItem(eAkaCenaTyp.Cena03)
-        If NastaveniaOasisGlobal.CharakterCeny4 = eCharakterCeny.NeplatnaCena Then pPrvok.OdstranItem(eAkaCenaTyp.Cena04)
-        If NastaveniaOasisGlobal.CharakterCeny5 = eCharakterCeny.NeplatnaCena Then pPrvok.OdstranItem(eAkaCenaTyp.Cena05)
-        If NastaveniaOasisGlobal.CharakterCeny6 = eCharakterCeny.NeplatnaCena Then pPrvok.OdstranItem(eAkaCenaTyp.Cena06)
-        If NastaveniaOasisGlobal.CharakterCeny7 = eCharakterCeny.NeplatnaCena Then pPrvok.OdstranItem(eAkaCenaTyp.Cena07)
-        If NastaveniaOasisGlobal.CharakterCeny8 = eCharakterCeny.NeplatnaCena Then pPrvok.OdstranItem(eAkaCenaTyp.Cena08)
-        pPrvok.OdstranItem(eAkaCenaTyp.Nastavenie)
-        pPrvok.OdstranItem(eAkaCenaTyp.Naklad)
-        pPrvok.OdstranItem(eAkaCenaTyp.Nulova)
-        pPrvok.OdstranItem(eAkaCenaTyp.NeplatnaCena)
+        If NastaveniaOasisGlobal.CharakterCeny1 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_1)
+        If NastaveniaOasisGlobal.CharakterCeny2 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_2)
+        If NastaveniaOasisGlobal.CharakterCeny3 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_3)
+        If NastaveniaOasisGlobal.CharakterCeny4 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_4)
+        If NastaveniaOasisGlobal.CharakterCeny5 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_5)
+        If NastaveniaOasisGlobal.CharakterCeny6 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_6)
+        If NastaveniaOasisGlobal.CharakterCeny7 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_7)
+        If NastaveniaOasisGlobal.CharakterCeny8 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_8)
+        pPrvok.OdstranItem(eAkaCenaTyp.Nákupná)
+        pPrvok.OdstranItem(eAkaCenaTyp.NákupnáON)
+        pPrvok.OdstranItem(eAkaCenaTyp.Skladová)
+        pPrvok.OdstranItem(eAkaCenaTyp.Kalkulačná)
     End Sub
 
     Private Sub BSimpleButtonTypyDokladov_Click(sender As Object, e As EventArgs) Handles BSimpleButtonTypyDokladov.Click

@@ -59,21 +59,21 @@ Public Class parPeriferiaMettlerToledoFreshWay
 
 	Private Sub OdstranNepouzivaneCeny(pPrvok As bImageComboBoxEdit)
 
-		If NastaveniaOasisGlobal.CharakterCeny1 = eCharakterCeny.Necinny Then pPrvok.OdstranItem(eAkaCenaTyp.Cena1)
-		If NastaveniaOasisGlobal.CharakterCeny2 = eCharakterCeny.Necinny Then pPrvok.OdstranItem(eAkaCenaTyp.Cena2)
-		If NastaveniaOasisGlobal.CharakterCeny3 = eCharakterCeny.Necinny Then pPrvok.OdstranItem(eAkaCenaTyp.Cena3)
-		If NastaveniaOasisGlobal.CharakterCeny4 = eCharakterCeny.Necinny Then pPrvok.OdstranItem(eAkaCenaTyp.Cena4)
-		If NastaveniaOasisGlobal.CharakterCeny5 = eCharakterCeny.Necinny Then pPrvok.OdstranItem(eAkaCenaTyp.Cena5)
-		If NastaveniaOasisGlobal.CharakterCeny6 = eCharakterCeny.Necinny Then pPrvok.OdstranItem(eAkaCenaTyp.Cena6)
-		If NastaveniaOasisGlobal.CharakterCeny7 = eCharakterCeny.Necinny Then pPrvok.OdstranItem(eAkaCenaTyp.Cena7)
-		If NastaveniaOasisGlobal.CharakterCeny8 = eCharakterCeny.Necinny Then pPrvok.OdstranItem(eAkaCenaTyp.Cena8)
+		If NastaveniaOasisGlobal.CharakterCeny1 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_1)
+		If NastaveniaOasisGlobal.CharakterCeny2 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_2)
+		If NastaveniaOasisGlobal.CharakterCeny3 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_3)
+		If NastaveniaOasisGlobal.CharakterCeny4 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_4)
+		If NastaveniaOasisGlobal.CharakterCeny5 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_5)
+		If NastaveniaOasisGlobal.CharakterCeny6 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_6)
+		If NastaveniaOasisGlobal.CharakterCeny7 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_7)
+		If NastaveniaOasisGlobal.CharakterCeny8 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_8)
 
 		' These four price types are removed every time; prices 1 to 8 stay only while they are
 		' active.
-		pPrvok.OdstranItem(eAkaCenaTyp.CenaNema)
-		pPrvok.OdstranItem(eAkaCenaTyp.CenaBezDane)
-		pPrvok.OdstranItem(eAkaCenaTyp.PrázdnaniePrvok)
-		pPrvok.OdstranItem(eAkaCenaTyp.Necinna)
+		pPrvok.OdstranItem(eAkaCenaTyp.Nákupná)
+		pPrvok.OdstranItem(eAkaCenaTyp.NákupnáON)
+		pPrvok.OdstranItem(eAkaCenaTyp.Skladová)
+		pPrvok.OdstranItem(eAkaCenaTyp.Kalkulačná)
 
 	End Sub
 

@@ -58,19 +58,19 @@ Public Class parPeriferiaMettlerToledobPlus
 
     Private Sub OdstranNepouzivaneCeny(pPrvok As ObneDor.Fw.Win.bImageComboBoxEdit)
 
-        If NastaveniaOasisGlobal.CharakterCeny1 = eCharakterCeny.Nepouziva Then pPrvok.OdstranItem(eAkaCenaTyp.NakupaPredaja)
-        If NastaveniaOasisGlobal.CharakterCeny2 = eCharakterCeny.Nepouziva Then pPrvok.OdstranItem(eAkaCenaTyp.CelkovaMarkaSperkyPreklenovanie)
-        If NastaveniaOasisGlobal.CharakterCeny3 = eCharakterCeny.Nepouziva Then pPrvok.OdstranItem(eAkaCenaTyp.FinalizaciaKontraktacnePredaje)
-        If NastaveniaOasisGlobal.CharakterCeny4 = eCharakterCeny.Nepouziva Then pPrvok.OdstranItem(eAkaCenaTyp.ObstaravacieNakupneCeny)
-        If NastaveniaOasisGlobal.CharakterCeny5 = eCharakterCeny.Nepouziva Then pPrvok.OdstranItem(eAkaCenaTyp.DokumentacneCeny)
-        If NastaveniaOasisGlobal.CharakterCeny6 = eCharakterCeny.Nepouziva Then pPrvok.OdstranItem(eAkaCenaTyp.RegulacneCeny)
-        If NastaveniaOasisGlobal.CharakterCeny7 = eCharakterCeny.Nepouziva Then pPrvok.OdstranItem(eAkaCenaTyp.DalsiaCena7)
-        If NastaveniaOasisGlobal.CharakterCeny8 = eCharakterCeny.Nepouziva Then pPrvok.OdstranItem(eAkaCenaTyp.DalsiaCena8)
+        If NastaveniaOasisGlobal.CharakterCeny1 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_1)
+        If NastaveniaOasisGlobal.CharakterCeny2 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_2)
+        If NastaveniaOasisGlobal.CharakterCeny3 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_3)
+        If NastaveniaOasisGlobal.CharakterCeny4 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_4)
+        If NastaveniaOasisGlobal.CharakterCeny5 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_5)
+        If NastaveniaOasisGlobal.CharakterCeny6 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_6)
+        If NastaveniaOasisGlobal.CharakterCeny7 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_7)
+        If NastaveniaOasisGlobal.CharakterCeny8 = eCharakterCeny.Nepoužívať Then pPrvok.OdstranItem(eAkaCenaTyp.Cena_8)
         ' These four price types are always removed, whatever the global settings say.
-        pPrvok.OdstranItem(eAkaCenaTyp.ObdobnePredajne)
-        pPrvok.OdstranItem(eAkaCenaTyp.CenaMOC)
-        pPrvok.OdstranItem(eAkaCenaTyp.Nespecifikovana)
-        pPrvok.OdstranItem(eAkaCenaTyp.KontraktacnaCenaBudContraktacneCeny)
+        pPrvok.OdstranItem(eAkaCenaTyp.Nákupná)
+        pPrvok.OdstranItem(eAkaCenaTyp.NákupnáON)
+        pPrvok.OdstranItem(eAkaCenaTyp.Skladová)
+        pPrvok.OdstranItem(eAkaCenaTyp.Kalkulačná)
     End Sub
 
     ''' <summary>

@@ -11,6 +11,7 @@ using System.Windows.Forms;
 using DevExpress.Data;
 using DevExpress.Data.Filtering;
 using DevExpress.Utils;
+using DevExpress.XtraEditors.Controls;
 using DevExpress.XtraEditors.Repository;
 using DevExpress.XtraGrid.Columns;
 using DevExpress.XtraGrid.Views.Grid.ViewInfo;
@@ -260,8 +261,6 @@ namespace DevExpress.XtraGrid.Views.Base
         public void DefaultDraw() { }
     }
     public delegate void RowCellCustomDrawEventHandler(object sender, RowCellCustomDrawEventArgs e);
-    public partial class BaseContainerValidateEditorEventArgs : EventArgs { public BaseContainerValidateEditorEventArgs(object value) { Value = value; } public object Value { get; set; } public bool Valid { get; set; } = true; public string ErrorText { get; set; } }
-    public delegate void BaseContainerValidateEditorEventHandler(object sender, BaseContainerValidateEditorEventArgs e);
     public partial class ValidateRowEventArgs : EventArgs { public ValidateRowEventArgs(int rowHandle, object row) { RowHandle = rowHandle; Row = row; } public int RowHandle { get; } public object Row { get; } public bool Valid { get; set; } = true; public string ErrorText { get; set; } }
     public delegate void ValidateRowEventHandler(object sender, ValidateRowEventArgs e);
     public partial class InvalidRowExceptionEventArgs : EventArgs { public InvalidRowExceptionEventArgs(string errorText, int rowHandle, object row) { ErrorText = errorText; RowHandle = rowHandle; Row = row; } public string ErrorText { get; set; } public int RowHandle { get; } public object Row { get; } public XtraEditors.ExceptionMode ExceptionMode { get; set; } public string WindowCaption { get; set; } public Exception Exception { get; set; } }

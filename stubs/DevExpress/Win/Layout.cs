@@ -158,7 +158,7 @@ namespace DevExpress.XtraLayout
         public string HighlightFocusedItem2 { get; set; }
         internal Label label;
     }
-    public partial class EmptySpaceItem : BaseLayoutItem
+    public partial class EmptySpaceItem : LayoutControlItem
     {
         public EmptySpaceItem() { TextVisible = false; }
         public EmptySpaceItem(LayoutGroup parent) : this() { (parent as LayoutControlGroup)?.AddItem(this); }
@@ -446,6 +446,8 @@ namespace DevExpress.XtraLayout
             bool vis = visible && item.Visible;
             switch (item)
             {
+                case SimpleLabelItem sl:
+                    break;
                 case LayoutControlItem ci:
                     if (ci.Control != null)
                     {
@@ -471,8 +473,6 @@ namespace DevExpress.XtraLayout
                         }
                         else if (ci.label != null) ci.label.Visible = false;
                     }
-                    break;
-                case SimpleLabelItem sl:
                     break;
                 case TabbedGroup tg:
                     var sel = tg.SelectedTabPage;

@@ -108,42 +108,42 @@ Partial Public Class parOasis
         ' price level is left to build on. Each block below drops its own level and every higher
         ' one. For example, level 3 still offers C1 and C2 but not C3 to C8, so a level is never
         ' based on itself or a later level.
-        BEnumGridLookUpEditPrirazkaC1.OdstranItem(eCenoveHladiny.Uziv, eCenoveHladiny.C1, eCenoveHladiny.C2,
-                                                  eCenoveHladiny.C3,
-                                                  eCenoveHladiny.C4, eCenoveHladiny.C5, eCenoveHladiny.C6, eCenoveHladiny.C7,
-                                                  eCenoveHladiny.C8,
-                                                  eCenoveHladiny.PosledPriem)
+        BEnumGridLookUpEditPrirazkaC1.OdstranItem(eCenoveHladiny.Cena_1, eCenoveHladiny.Cena_2,
+                                                  eCenoveHladiny.Cena_3,
+                                                  eCenoveHladiny.Cena_4, eCenoveHladiny.Cena_5, eCenoveHladiny.Cena_6, eCenoveHladiny.Cena_7,
+                                                  eCenoveHladiny.Cena_8,
+                                                  eCenoveHladiny.zDokladu)
 
         SetParams(BEnumGridLookUpEditPrirazkaC2, NastaveniaOasisGlobal, "PrirazkaCeny2", GetType(eCenoveHladiny))
-        BEnumGridLookUpEditPrirazkaC2.OdstranItem(eCenoveHladiny.Uziv, eCenoveHladiny.C2, eCenoveHladiny.C3,
-                                                  eCenoveHladiny.C4,
-                                                  eCenoveHladiny.C5, eCenoveHladiny.C6, eCenoveHladiny.C7, eCenoveHladiny.C8,
-                                                  eCenoveHladiny.PosledPriem)
+        BEnumGridLookUpEditPrirazkaC2.OdstranItem(eCenoveHladiny.Cena_2, eCenoveHladiny.Cena_3,
+                                                  eCenoveHladiny.Cena_4,
+                                                  eCenoveHladiny.Cena_5, eCenoveHladiny.Cena_6, eCenoveHladiny.Cena_7, eCenoveHladiny.Cena_8,
+                                                  eCenoveHladiny.zDokladu)
 
         SetParams(BEnumGridLookUpEditPrirazkaC3, NastaveniaOasisGlobal, "PrirazkaCeny3", GetType(eCenoveHladiny))
-        BEnumGridLookUpEditPrirazkaC3.OdstranItem(eCenoveHladiny.Uziv, eCenoveHladiny.C3, eCenoveHladiny.C4,
-                                                  eCenoveHladiny.C5,
-                                                  eCenoveHladiny.C6, eCenoveHladiny.C7, eCenoveHladiny.C8, eCenoveHladiny.PosledPriem)
+        BEnumGridLookUpEditPrirazkaC3.OdstranItem(eCenoveHladiny.Cena_3, eCenoveHladiny.Cena_4,
+                                                  eCenoveHladiny.Cena_5,
+                                                  eCenoveHladiny.Cena_6, eCenoveHladiny.Cena_7, eCenoveHladiny.Cena_8, eCenoveHladiny.zDokladu)
 
         SetParams(BEnumGridLookUpEditPrirazkaC4, NastaveniaOasisGlobal, "PrirazkaCeny4", GetType(eCenoveHladiny))
-        BEnumGridLookUpEditPrirazkaC4.OdstranItem(eCenoveHladiny.Uziv, eCenoveHladiny.C4, eCenoveHladiny.C5, eCenoveHladiny.C6,
-                                                  eCenoveHladiny.C7, eCenoveHladiny.C8, eCenoveHladiny.PosledPriem)
+        BEnumGridLookUpEditPrirazkaC4.OdstranItem(eCenoveHladiny.Cena_4, eCenoveHladiny.Cena_5, eCenoveHladiny.Cena_6,
+                                                  eCenoveHladiny.Cena_7, eCenoveHladiny.Cena_8, eCenoveHladiny.zDokladu)
 
         SetParams(BEnumGridLookUpEditPrirazkaC5, NastaveniaOasisGlobal, "PrirazkaCeny5", GetType(eCenoveHladiny))
-        BEnumGridLookUpEditPrirazkaC5.OdstranItem(eCenoveHladiny.Uziv, eCenoveHladiny.C5, eCenoveHladiny.C6, eCenoveHladiny.C7,
-                                                  eCenoveHladiny.C8, eCenoveHladiny.PosledPriem)
+        BEnumGridLookUpEditPrirazkaC5.OdstranItem(eCenoveHladiny.Cena_5, eCenoveHladiny.Cena_6, eCenoveHladiny.Cena_7,
+                                                  eCenoveHladiny.Cena_8, eCenoveHladiny.zDokladu)
 
         SetParams(BEnumGridLookUpEditPrirazkaC6, NastaveniaOasisGlobal, "PrirazkaCeny6", GetType(eCenoveHladiny))
-        BEnumGridLookUpEditPrirazkaC6.OdstranItem(eCenoveHladiny.Uziv, eCenoveHladiny.C6, eCenoveHladiny.C7, eCenoveHladiny.C8,
-                                                  eCenoveHladiny.PosledPriem)
+        BEnumGridLookUpEditPrirazkaC6.OdstranItem(eCenoveHladiny.Cena_6, eCenoveHladiny.Cena_7, eCenoveHladiny.Cena_8,
+                                                  eCenoveHladiny.zDokladu)
 
         SetParams(BEnumGridLookUpEditPrirazkaC7, NastaveniaOasisGlobal, "PrirazkaCeny7", GetType(eCenoveHladiny))
-        BEnumGridLookUpEditPrirazkaC7.OdstranItem(eCenoveHladiny.Uziv, eCenoveHladiny.C7, eCenoveHladiny.C8,
-                                                  eCenoveHladiny.PosledPriem)
+        BEnumGridLookUpEditPrirazkaC7.OdstranItem(eCenoveHladiny.Cena_7, eCenoveHladiny.Cena_8,
+                                                  eCenoveHladiny.zDokladu)
 
         SetParams(BEnumGridLookUpEditPrirazkaC8, NastaveniaOasisGlobal, "PrirazkaCeny8", GetType(eCenoveHladiny))
 
-        BEnumGridLookUpEditPrirazkaC8.OdstranItem(eCenoveHladiny.Uziv, eCenoveHladiny.C8, eCenoveHladiny.PosledPriem)
+        BEnumGridLookUpEditPrirazkaC8.OdstranItem(eCenoveHladiny.Cena_8, eCenoveHladiny.zDokladu)
 
         'otazka ci nastavovat len menu ktore je ine ako domace
         lXpc = New XPServerCollectionSourceSun(CType(NastaveniaOasisGlobal.Session, UnitOfWorkSelneRix), GetType(tMena))

@@ -26,33 +26,33 @@ Public Class parVtzPrehliadkyV3
 
         ' Calendar display and reminders are stored per user. Notification settings below are
         ' stored globally.
-        chkPrehliadkyVKalendari.DataBindings.Add(New Binding("EditValue", NastaveniaUzivatel, Data.tNastaveniaSelneRixUzivatel.Fields.VtzPrehliadkyVKalendari.PropertyName, True))
-        chkPripomienkyPrehliadok.DataBindings.Add(New Binding("EditValue", NastaveniaUzivatel, Data.tNastaveniaSelneRixUzivatel.Fields.VtzPrehliadkyPripomienky.PropertyName, True))
-        BCalcEditPripomienkaPocetDniPred.DataBindings.Add(New Binding("EditValue", NastaveniaUzivatel, Data.tNastaveniaSelneRixUzivatel.Fields.VtzPrehliadkyPripPocDniPred.PropertyName, True))
-        chkPrehliadkaNova.DataBindings.Add(New Binding("EditValue", NastaveniaGlobal, Data.tNastaveniaSelneRixGlobal.Fields.VtzPrehliadkyNotifikacia.PropertyName, True))
-        BCalcEditNotifikaciaPocetDniPred.DataBindings.Add(New Binding("EditValue", NastaveniaGlobal, Data.tNastaveniaSelneRixGlobal.Fields.VtzPrehliadkyNotifPocDniPred.PropertyName, True))
+        chkPrehliadkyVKalendari.DataBindings.Add(New Binding("EditValue", NastaveniaUzivatel, tNastaveniaEcoSunUzivatel.Fields.VtzPrehliadkyVKalendari.PropertyName, True))
+        chkPripomienkyPrehliadok.DataBindings.Add(New Binding("EditValue", NastaveniaUzivatel, tNastaveniaEcoSunUzivatel.Fields.VtzPrehliadkyPripomienky.PropertyName, True))
+        BCalcEditPripomienkaPocetDniPred.DataBindings.Add(New Binding("EditValue", NastaveniaUzivatel, tNastaveniaEcoSunUzivatel.Fields.VtzPrehliadkyPripPocDniPred.PropertyName, True))
+        chkPrehliadkaNova.DataBindings.Add(New Binding("EditValue", NastaveniaGlobal, tNastaveniaEcoSunGlobal.Fields.VtzPrehliadkyNotifikacia.PropertyName, True))
+        BCalcEditNotifikaciaPocetDniPred.DataBindings.Add(New Binding("EditValue", NastaveniaGlobal, tNastaveniaEcoSunGlobal.Fields.VtzPrehliadkyNotifPocDniPred.PropertyName, True))
         ' This binds by a literal property name, so renaming the property is not caught at compile
         ' time.
         BSpinEditOpakovatKazdychXdni.DataBindings.Add(New Binding("EditValue", NastaveniaGlobal, "VtzPrehliadkyNotifOpakovanie", True))
-        txtNotifikacieDalsieAdresy.DataBindings.Add(New Binding("EditValue", NastaveniaGlobal, Data.tNastaveniaSelneRixGlobal.Fields.VtzPrehliadkyNotifikaciaDalsieAdresy.PropertyName, True))
+        txtNotifikacieDalsieAdresy.DataBindings.Add(New Binding("EditValue", NastaveniaGlobal, tNastaveniaEcoSunGlobal.Fields.VtzPrehliadkyNotifikaciaDalsieAdresy.PropertyName, True))
 
-        SetParams(BEnumGridLookUpEditUdaj1, NastaveniaGlobal, Data.tNastaveniaSelneRixGlobal.Fields.VtzNazovPrehliadky1.PropertyName, GetType(enumUdajePrehliadky))
-        SetParams(BEnumGridLookUpEditUdaj2, NastaveniaGlobal, Data.tNastaveniaSelneRixGlobal.Fields.VtzNazovPrehliadky2.PropertyName, GetType(enumUdajePrehliadky))
-        SetParams(BEnumGridLookUpEditUdaj3, NastaveniaGlobal, Data.tNastaveniaSelneRixGlobal.Fields.VtzNazovPrehliadky3.PropertyName, GetType(enumUdajePrehliadky))
-        SetParams(BEnumGridLookUpEditUdaj4, NastaveniaGlobal, Data.tNastaveniaSelneRixGlobal.Fields.VtzNazovPrehliadky4.PropertyName, GetType(enumUdajePrehliadky))
-        SetParams(BEnumGridLookUpEditUdaj5, NastaveniaGlobal, Data.tNastaveniaSelneRixGlobal.Fields.VtzNazovPrehliadky5.PropertyName, GetType(enumUdajePrehliadky))
-        SetParams(BEnumGridLookUpEditUdaj6, NastaveniaGlobal, Data.tNastaveniaSelneRixGlobal.Fields.VtzNazovPrehliadky6.PropertyName, GetType(enumUdajePrehliadky))
-        BTextEditOddelovacUdajov.DataBindings.Add(New Binding("EditValue", NastaveniaGlobal, Data.tNastaveniaSelneRixGlobal.Fields.VtzOddelovacUdajov.PropertyName, True))
+        SetParams(BEnumGridLookUpEditUdaj1, NastaveniaGlobal, tNastaveniaEcoSunGlobal.Fields.VtzNazovPrehliadky1.PropertyName, GetType(enumUdajePrehliadky))
+        SetParams(BEnumGridLookUpEditUdaj2, NastaveniaGlobal, tNastaveniaEcoSunGlobal.Fields.VtzNazovPrehliadky2.PropertyName, GetType(enumUdajePrehliadky))
+        SetParams(BEnumGridLookUpEditUdaj3, NastaveniaGlobal, tNastaveniaEcoSunGlobal.Fields.VtzNazovPrehliadky3.PropertyName, GetType(enumUdajePrehliadky))
+        SetParams(BEnumGridLookUpEditUdaj4, NastaveniaGlobal, tNastaveniaEcoSunGlobal.Fields.VtzNazovPrehliadky4.PropertyName, GetType(enumUdajePrehliadky))
+        SetParams(BEnumGridLookUpEditUdaj5, NastaveniaGlobal, tNastaveniaEcoSunGlobal.Fields.VtzNazovPrehliadky5.PropertyName, GetType(enumUdajePrehliadky))
+        SetParams(BEnumGridLookUpEditUdaj6, NastaveniaGlobal, tNastaveniaEcoSunGlobal.Fields.VtzNazovPrehliadky6.PropertyName, GetType(enumUdajePrehliadky))
+        BTextEditOddelovacUdajov.DataBindings.Add(New Binding("EditValue", NastaveniaGlobal, tNastaveniaEcoSunGlobal.Fields.VtzOddelovacUdajov.PropertyName, True))
 
-        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryDraha, Data.tNastaveniaSelneRixGlobal.Fields.SablonyWebProtokolovDraha)
-        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryElektrickeZariadenia, Data.tNastaveniaSelneRixGlobal.Fields.SablonyWebProtokolovElektrickeZariadenia)
-        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryPHP, Data.tNastaveniaSelneRixGlobal.Fields.SablonyWebProtokolovPHP)
-        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryPlynoveZariadenia, Data.tNastaveniaSelneRixGlobal.Fields.SablonyWebProtokolovPlynoveZariadenia)
-        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryTlakoveZariadenia, Data.tNastaveniaSelneRixGlobal.Fields.SablonyWebProtokolovTlakoveZariadenia)
-        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryZdvihacieZariadenia, Data.tNastaveniaSelneRixGlobal.Fields.SablonyWebProtokolovZdvihacieZariadenia)
-        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryPoziarneUzavery, Data.tNastaveniaSelneRixGlobal.Fields.SablonyWebProtokolovPoziarneUzavery)
-        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryHydrantoveSystemy, Data.tNastaveniaSelneRixGlobal.Fields.SablonyWebProtokolovHydrantoveSystemy)
-        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryNezaradeneZariadenia, Data.tNastaveniaSelneRixGlobal.Fields.SablonyWebProtokolovNezaradeneZariadenia)
+        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryDraha, tNastaveniaEcoSunGlobal.Fields.SablonyWebProtokolovDraha)
+        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryElektrickeZariadenia, tNastaveniaEcoSunGlobal.Fields.SablonyWebProtokolovElektrickeZariadenia)
+        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryPHP, tNastaveniaEcoSunGlobal.Fields.SablonyWebProtokolovPHP)
+        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryPlynoveZariadenia, tNastaveniaEcoSunGlobal.Fields.SablonyWebProtokolovPlynoveZariadenia)
+        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryTlakoveZariadenia, tNastaveniaEcoSunGlobal.Fields.SablonyWebProtokolovTlakoveZariadenia)
+        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryZdvihacieZariadenia, tNastaveniaEcoSunGlobal.Fields.SablonyWebProtokolovZdvihacieZariadenia)
+        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryPoziarneUzavery, tNastaveniaEcoSunGlobal.Fields.SablonyWebProtokolovPoziarneUzavery)
+        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryHydrantoveSystemy, tNastaveniaEcoSunGlobal.Fields.SablonyWebProtokolovHydrantoveSystemy)
+        BindSablonyWebProtokolov(BCheckedComboBoxEditSuboryNezaradeneZariadenia, tNastaveniaEcoSunGlobal.Fields.SablonyWebProtokolovNezaradeneZariadenia)
 
         ' The repeat interval accepts any non-negative integer.
         BSpinEditOpakovatKazdychXdni.Properties.MinValue = 0
