@@ -13,7 +13,7 @@ Partial Public Class parGlobalneVlastnaOrg
     ''' Every change writes straight into the point-of-sale setting: ticked means prices are entered
     ''' without VAT, unticked means with VAT.
     ''' </summary>
-    Private Sub BCheckEditNeplatca_CheckedChanged(sender As Object, e As EventArgs) Handles BCheckEditNeplatca.CheckedChanged
+    Private Sub BCheckEditNeplatca_CheckedChanged(sender As Object, e As EventArgs) Handles BCheckEditNeplatca.CheckedChanged, BCheckEditNeplatca.EditValueChanged
         If BCheckEditNeplatca.Checked Then
             ParentFormEcoSun.AplikaciaDataEcoSun.Nastavenia.PocitacShop.ZadavatCenuBezDPH = True
         Else

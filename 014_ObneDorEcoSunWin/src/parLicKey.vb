@@ -12,6 +12,7 @@ Public Class parLicKey
     Private uow As UnitOfWorkEcoSun
     Private _xpcLicencie As XPCollectionSun(Of tLicencie)
     Private aplikaciadata As AplikaciaDataEcosun
+    Private lText_XML As WinLicencie
     Private NieJeVlFirma As Boolean = False
     Private ZleIco As Boolean = False
     Private akaChyba As String = My.Resources.NastaveniaparLicKeyChybaPriNacitaniLicencie

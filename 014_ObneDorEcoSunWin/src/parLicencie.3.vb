@@ -46,18 +46,18 @@ Partial Public Class parLicencie
 #Region "Changes"
     Private Sub chkGrPro_Zmena()
         Dim _propLicencia As String = "AppProLicencia"
-        Call zapnivypni(eAplikaciaTyp.Project, chkGrPRO, ComboBoxPROLic, , BSimpleButtonPro, "AppPro", _propLicencia, okrem:="AppProPocet")
+        Call zapnivypni(eAplikaciaTyp.Project, chkGrPRO, ComboBoxPROLic, Nothing, BSimpleButtonPro, "AppPro", _propLicencia, "AppProPocet")
 
         ' Read back from Editobject after zapnivypni so the combo shows the stored licence. When
         ' the value differs, setting EditValue raises EditValueChanged, so NastavLimit also runs
         ' through that handler.
         ComboBoxPROLic.EditValue = Editobject.GetMemberValue(_propLicencia)
         ' The limit is set after the combo holds its final licence value.
-        NastavLimit(eAplikaciaTyp.Project, ComboBoxPROLic, , _propLicencia, "AppProLimit")
+        NastavLimit(eAplikaciaTyp.Project, ComboBoxPROLic, Nothing, _propLicencia, "AppProLimit")
     End Sub
 
     Private Sub ProTyp_Zmena()
-        NastavLimit(eAplikaciaTyp.Project, ComboBoxPROLic, , "AppProLicencia", "AppProLimit")
+        NastavLimit(eAplikaciaTyp.Project, ComboBoxPROLic, Nothing, "AppProLicencia", "AppProLimit")
     End Sub
 #End Region
 #Region "Handles"
@@ -111,17 +111,17 @@ Partial Public Class parLicencie
 #Region "Changes"
     Private Sub chkGrCmms_Zmena()
 
-        Call zapnivypni(eAplikaciaTyp.Servis, chkGrCMMS, ComboBoxCMMSLic, , BSimpleButtonCMMS, "AppCmms", "AppCmmsLicencia", okrem:="AppCmmsPocet")
+        Call zapnivypni(eAplikaciaTyp.Servis, chkGrCMMS, ComboBoxCMMSLic, Nothing, BSimpleButtonCMMS, "AppCmms", "AppCmmsLicencia", "AppCmmsPocet")
 
         Dim _polickaCmmsLic As String = "AppCmmsLicencia"
         ComboBoxCMMSLic.EditValue = Editobject.GetMemberValue(_polickaCmmsLic)
-        NastavLimit(eAplikaciaTyp.Servis, ComboBoxCMMSLic, , _polickaCmmsLic, "AppCmmsLimit")
+        NastavLimit(eAplikaciaTyp.Servis, ComboBoxCMMSLic, Nothing, _polickaCmmsLic, "AppCmmsLimit")
 
         ' PreverujPriZmene runs after NastavLimit so it sees the final licence and limit.
         PreverujPriZmene()
     End Sub
     Private Sub CmmsTyp_Zmena()
-        NastavLimit(eAplikaciaTyp.Servis, ComboBoxCMMSLic, , "AppCmmsLicencia", "AppCmmsLimit")
+        NastavLimit(eAplikaciaTyp.Servis, ComboBoxCMMSLic, Nothing, "AppCmmsLicencia", "AppCmmsLimit")
     End Sub
 #End Region
 #Region "Handles"
@@ -168,16 +168,16 @@ Partial Public Class parLicencie
 #Region "Changes"
     Private Sub chkGrVTZ_Zmena()
 
-        Call zapnivypni(eAplikaciaTyp.VTZ, chkGrVTZ, ComboBoxVTZLic, , BSimpleButtonVTZ, "AppVtz", "AppVtzLicencia", okrem:="AppVtzPocet")
+        Call zapnivypni(eAplikaciaTyp.VTZ, chkGrVTZ, ComboBoxVTZLic, Nothing, BSimpleButtonVTZ, "AppVtz", "AppVtzLicencia", "AppVtzPocet")
 
         ComboBoxVTZLic.EditValue = Editobject.GetMemberValue("AppVtzLicencia")
-        NastavLimit(eAplikaciaTyp.VTZ, ComboBoxVTZLic, , "AppVtzLicencia", "AppVtzLimit")
+        NastavLimit(eAplikaciaTyp.VTZ, ComboBoxVTZLic, Nothing, "AppVtzLicencia", "AppVtzLimit")
 
         ' PreverujPriZmene runs after NastavLimit so it sees the final licence and limit.
         PreverujPriZmene()
     End Sub
     Private Sub VTZTyp_Zmena()
-        NastavLimit(eAplikaciaTyp.VTZ, ComboBoxVTZLic, , "AppVtzLicencia", "AppVtzLimit")
+        NastavLimit(eAplikaciaTyp.VTZ, ComboBoxVTZLic, Nothing, "AppVtzLicencia", "AppVtzLimit")
     End Sub
 #End Region
 #Region "Handles"
@@ -217,16 +217,16 @@ Partial Public Class parLicencie
 #Region "Changes"
     Private Sub chkGrUTZ_Zmena()
 
-        Call zapnivypni(eAplikaciaTyp.Utilita, chkGrUTZ, ComboBoxUTZLic, , BSimpleButtonUTZ, "AppUtz", "AppUtzLicencia", okrem:="AppUtzPocet")
+        Call zapnivypni(eAplikaciaTyp.Utilita, chkGrUTZ, ComboBoxUTZLic, Nothing, BSimpleButtonUTZ, "AppUtz", "AppUtzLicencia", "AppUtzPocet")
 
         ComboBoxUTZLic.EditValue = Editobject.GetMemberValue("AppUtzLicencia")
-        NastavLimit(eAplikaciaTyp.Utilita, ComboBoxUTZLic, , "AppUtzLicencia", "AppUtzLimit")
+        NastavLimit(eAplikaciaTyp.Utilita, ComboBoxUTZLic, Nothing, "AppUtzLicencia", "AppUtzLimit")
 
         ' PreverujPriZmene runs after NastavLimit so it sees the final licence and limit.
         PreverujPriZmene()
     End Sub
     Private Sub UTZTyp_Zmena()
-        NastavLimit(eAplikaciaTyp.Utilita, ComboBoxUTZLic, , "AppUtzLicencia", "AppUtzLimit")
+        NastavLimit(eAplikaciaTyp.Utilita, ComboBoxUTZLic, Nothing, "AppUtzLicencia", "AppUtzLimit")
     End Sub
 #End Region
 #Region "Handles"
@@ -273,14 +273,14 @@ Partial Public Class parLicencie
     ''' </summary>
     Private Sub chkGrPAM_Zmena()
         Dim polickaPam As String = "AppPamLicencia"
-        Call zapnivypni(eAplikaciaTyp.PAM, chkGrPAM, ComboBoxPAmLic, , BSimpleButtonPAM, "AppPam", polickaPam, okrem:="AppPamPocet")
+        Call zapnivypni(eAplikaciaTyp.PAM, chkGrPAM, ComboBoxPAmLic, Nothing, BSimpleButtonPAM, "AppPam", polickaPam, "AppPamPocet")
 
         ComboBoxPAmLic.EditValue = Editobject.GetMemberValue(polickaPam)
-        NastavLimit(eAplikaciaTyp.PAM, ComboBoxPAmLic, , polickaPam, "AppPamLimit")
+        NastavLimit(eAplikaciaTyp.PAM, ComboBoxPAmLic, Nothing, polickaPam, "AppPamLimit")
     End Sub
 
     Private Sub PamTyp_Zmena()
-        NastavLimit(eAplikaciaTyp.PAM, ComboBoxPAmLic, , "AppPamLicencia", "AppPamLimit")
+        NastavLimit(eAplikaciaTyp.PAM, ComboBoxPAmLic, Nothing, "AppPamLicencia", "AppPamLimit")
     End Sub
 #End Region
 #Region "Handles"
@@ -324,13 +324,13 @@ Partial Public Class parLicencie
 #Region "Changes"
     Private Sub chkGrESC_Zmena()
         Dim polickaESC As String = "AppEscLicencia"
-        Call zapnivypni(eAplikaciaTyp.ESC, chkGrESC, ComboBoxESCLic, , BSimpleButtonESC, "AppEsc", polickaESC, okrem:="AppEscPocet")
+        Call zapnivypni(eAplikaciaTyp.ESC, chkGrESC, ComboBoxESCLic, Nothing, BSimpleButtonESC, "AppEsc", polickaESC, "AppEscPocet")
 
         ComboBoxESCLic.EditValue = Editobject.GetMemberValue(polickaESC)
-        NastavLimit(eAplikaciaTyp.ESC, ComboBoxESCLic, , polickaESC, "AppEscLimit")
+        NastavLimit(eAplikaciaTyp.ESC, ComboBoxESCLic, Nothing, polickaESC, "AppEscLimit")
     End Sub
     Private Sub ESCTyp_Zmena()
-        NastavLimit(eAplikaciaTyp.ESC, ComboBoxESCLic, , "AppEscLicencia", "AppEscLimit")
+        NastavLimit(eAplikaciaTyp.ESC, ComboBoxESCLic, Nothing, "AppEscLicencia", "AppEscLimit")
     End Sub
 #End Region
 #Region "Handles"
@@ -374,15 +374,15 @@ Partial Public Class parLicencie
 #Region "Changes"
     Private Sub chkGrSHOP_Zmena()
         Dim polickaSHOP As String = "AppSHOPLicencia"
-        Call zapnivypni(eAplikaciaTyp.Shop, chkGrShop, ComboBoxSHOPLic, , BSimpleButtonSHOP, "AppSHOP", polickaSHOP, okrem:="AppSHOPPocet")
+        Call zapnivypni(eAplikaciaTyp.Shop, chkGrShop, ComboBoxSHOPLic, Nothing, BSimpleButtonSHOP, "AppSHOP", polickaSHOP, "AppSHOPPocet")
 
         ' Read back after zapnivypni. A changed value also fires ComboBoxSHOPTyp_EditValueChanged,
         ' which recalculates the limit again.
         ComboBoxSHOPLic.EditValue = Editobject.GetMemberValue("AppSHOPLicencia")
-        NastavLimit(eAplikaciaTyp.Shop, ComboBoxSHOPLic, , "AppSHOPLicencia", "AppSHOPLimit")
+        NastavLimit(eAplikaciaTyp.Shop, ComboBoxSHOPLic, Nothing, "AppSHOPLicencia", "AppSHOPLimit")
     End Sub
     Private Sub SHOPTyp_Zmena()
-        NastavLimit(eAplikaciaTyp.Shop, ComboBoxSHOPLic, , "AppSHOPLicencia", "AppSHOPLimit")
+        NastavLimit(eAplikaciaTyp.Shop, ComboBoxSHOPLic, Nothing, "AppSHOPLicencia", "AppSHOPLimit")
     End Sub
 #End Region
 #Region "Handles"
@@ -425,13 +425,13 @@ Partial Public Class parLicencie
 #Region "Changes"
     Private Sub chkGrFENREVEL_Zmena()
         Dim polickaFENREVEL As String = "AppFENREVELLicencia"
-        Call zapnivypni(eAplikaciaTyp.FENREVEL, chkGrFENREVEL, ComboBoxFENREVELLic, , BSimpleButtonFENREVEL, "AppFENREVEL", polickaFENREVEL, okrem:="AppFENREVELPocet")
+        Call zapnivypni(eAplikaciaTyp.FENREVEL, chkGrFENREVEL, ComboBoxFENREVELLic, Nothing, BSimpleButtonFENREVEL, "AppFENREVEL", polickaFENREVEL, "AppFENREVELPocet")
 
         ComboBoxFENREVELLic.EditValue = Editobject.GetMemberValue(polickaFENREVEL)
-        NastavLimit(eAplikaciaTyp.FENREVEL, ComboBoxFENREVELLic, , polickaFENREVEL, "AppFENREVELLimit")
+        NastavLimit(eAplikaciaTyp.FENREVEL, ComboBoxFENREVELLic, Nothing, polickaFENREVEL, "AppFENREVELLimit")
     End Sub
     Private Sub FENREVELTyp_Zmena()
-        NastavLimit(eAplikaciaTyp.FENREVEL, ComboBoxFENREVELLic, , "AppFENREVELLicencia", "AppFENREVELLimit")
+        NastavLimit(eAplikaciaTyp.FENREVEL, ComboBoxFENREVELLic, Nothing, "AppFENREVELLicencia", "AppFENREVELLimit")
     End Sub
 #End Region
 #Region "Handles"
@@ -474,13 +474,13 @@ Partial Public Class parLicencie
     End Sub
     Private Sub chkGrPU_Zmena()
 
-        Call zapnivypni(eAplikaciaTyp.PU, chkGrPU, ComboBoxPULic, , BSimpleButtonPU, "AppPU", "AppPULicencia", okrem:="AppPUPocet")
+        Call zapnivypni(eAplikaciaTyp.PU, chkGrPU, ComboBoxPULic, Nothing, BSimpleButtonPU, "AppPU", "AppPULicencia", "AppPUPocet")
 
         ComboBoxPULic.EditValue = Editobject.GetMemberValue("AppPULicencia")
-        NastavLimit(eAplikaciaTyp.PU, ComboBoxPULic, , "AppPULicencia", "AppPULimit")
+        NastavLimit(eAplikaciaTyp.PU, ComboBoxPULic, Nothing, "AppPULicencia", "AppPULimit")
     End Sub
     Private Sub PUTyp_Zmena()
-        NastavLimit(eAplikaciaTyp.PU, ComboBoxPULic, , "AppPULicencia", "AppPULimit")
+        NastavLimit(eAplikaciaTyp.PU, ComboBoxPULic, Nothing, "AppPULicencia", "AppPULimit")
     End Sub
 
     Private Sub chkGrPU_CheckStateChanged(sender As Object, e As EventArgs) Handles chkGrPU.CheckStateChanged
@@ -532,15 +532,15 @@ Partial Public Class parLicencie
     ''' </summary>
     Private Sub chkGrJU_Zmena()
 
-        Call zapnivypni(eAplikaciaTyp.JU, chkGrJU, ComboBoxJULic, , BSimpleButtonJU, "AppJU", "AppJULicencia", okrem:="AppJUPocet")
+        Call zapnivypni(eAplikaciaTyp.JU, chkGrJU, ComboBoxJULic, Nothing, BSimpleButtonJU, "AppJU", "AppJULicencia", "AppJUPocet")
 
         ' Read back after zapnivypni so the combo shows the stored JU licence before the limit is
         ' set.
         ComboBoxJULic.EditValue = Editobject.GetMemberValue("AppJULicencia")
-        NastavLimit(eAplikaciaTyp.JU, ComboBoxJULic, , "AppJULicencia", "AppJULimit")
+        NastavLimit(eAplikaciaTyp.JU, ComboBoxJULic, Nothing, "AppJULicencia", "AppJULimit")
     End Sub
     Private Sub JUTyp_Zmena()
-        NastavLimit(eAplikaciaTyp.JU, ComboBoxJULic, , "AppJULicencia", "AppJULimit")
+        NastavLimit(eAplikaciaTyp.JU, ComboBoxJULic, Nothing, "AppJULicencia", "AppJULimit")
     End Sub
 
 #End Region

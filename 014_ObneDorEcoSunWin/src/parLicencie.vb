@@ -79,6 +79,7 @@ Partial Public Class parLicencie
     ''' </summary>
     Private _xpcLicencie As XPCollectionSun(Of tLicencie)
     Private aplikaciadata As AplikaciaDataEcosun
+    Private lText_XML As WinLicencie
 
     ''' <summary>
     ''' Starts as False like the other Boolean flags.

@@ -28,6 +28,7 @@ Partial Public Class parLicencieN
     Dim uow As Data.UnitOfWorkEcoSun
     Private _xpcLicencie As Fw.Data.XPCollectionSun(Of Data.tLicencie)
     Dim aplikaciadata As Data.AplikaciaDataEcosun
+    Dim lText_XML As WinLicencie
     Dim NieJeVlFirma As Boolean
     Dim akaChyba As String
     Dim mamOdlozene As Boolean
