@@ -159,9 +159,9 @@ Partial Public Class FormWfsDiagram
                 ' The incoming connector's type follows the state of the step it came from; any
                 ' other state adds no connector.
                 If Not (Krok.ZKroku Is Nothing) Then
-                    If Krok.ZKroku.Stav = eWfsStav.Schvalene Then
+                    If Krok.ZKroku.Stav = eWfsStav.Schválené Then
                         ListConectov.Add(New ConnectionData With {.ConnectedTo = lastKey, .ConnectedFrom = DajNazovKrokuOrg(Krok.ZKroku), .Type = ConnectorClassType.SchvalovaciKonector})
-                    ElseIf Krok.ZKroku.Stav = eWfsStav.Zamietnute Then
+                    ElseIf Krok.ZKroku.Stav = eWfsStav.Zamietnuté Then
                         ListConectov.Add(New ConnectionData With {.ConnectedTo = lastKey, .ConnectedFrom = DajNazovKrokuOrg(Krok.ZKroku), .Type = ConnectorClassType.ZamietaciKonector})
                     End If
                 End If
@@ -174,7 +174,7 @@ Partial Public Class FormWfsDiagram
             Next
             ' lastKey now holds the run step with the highest definition number, and the outcome
             ' connector starts from it.
-            If ltwfs.Stav = eWfsStav.Schvalene Then
+            If ltwfs.Stav = eWfsStav.Schválené Then
                 ' The end node may already be recorded in krokyNavyse; the check avoids a second
                 ' node of that name while the connector is still added.
                 If Not krokyNavyse.ContainsKey(schvalne) Then
@@ -182,7 +182,7 @@ Partial Public Class FormWfsDiagram
                     listOkienok.Add(New DiagFData With {.ClassName = schvalne, .Type = ClassType.KoniecOk, .xpobject = ltwfs})
                 End If
                 ListConectov.Add(New ConnectionData With {.ConnectedTo = schvalne, .ConnectedFrom = lastKey, .Type = ConnectorClassType.Schvalene})
-            ElseIf ltwfs.Stav = eWfsStav.Zamietnute Then
+            ElseIf ltwfs.Stav = eWfsStav.Zamietnuté Then
                 If Not krokyNavyse.ContainsKey(zamietnute) Then
                     krokyNavyse.Add(zamietnute, zamietnute)
                     listOkienok.Add(New DiagFData With {.ClassName = zamietnute, .Type = ClassType.KoniecNo, .xpobject = ltwfs})
