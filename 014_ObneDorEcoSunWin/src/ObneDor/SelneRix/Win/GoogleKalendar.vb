@@ -22,8 +22,8 @@ Public Class GoogleKalendar : Inherits ObneDor.Fw.Win.GoogleKalendarFw
     Const constGoogleFileDataStore As String = "ObneDor.SelneRix"
     Const constGoogleAplikaciaNazov As String = "ObneDor.SelneRix"
 
-    Public UnitOfWorkGoogle As Data.UnitOfWorkSelneRix = Nothing
-    Public Event Synchronizacia(Appointment As Data.tUloha, AppointmentOutlook As DevExpress.XtraScheduler.Appointment, Typ As TypSynchronizacieGoogle)
+    Public UnitOfWorkGoogle As UnitOfWorkSelneRix = Nothing
+    Public Event Synchronizacia(Appointment As tUloha, AppointmentOutlook As DevExpress.XtraScheduler.Appointment, Typ As TypSynchronizacieGoogle)
     Public Event Synchronizovane(Appointment As DevExpress.XtraScheduler.Appointment)
 
     Public Event InicializujPocitadlo(Pocet As Integer, textInfo As String)
@@ -43,7 +43,7 @@ Public Class GoogleKalendar : Inherits ObneDor.Fw.Win.GoogleKalendarFw
         RaiseEvent InicializujPocitadlo(Pocet, textInfo)
     End Sub
 
-    Public Sub New(lapiWin As Fw.Win.AplikaciaWin, lKalendarKalendar As Fw.Win.uPanelKalendar, lUnit As Data.UnitOfWorkSelneRix)
+    Public Sub New(lapiWin As Fw.Win.AplikaciaWin, lKalendarKalendar As Fw.Win.uPanelKalendar, lUnit As UnitOfWorkSelneRix)
         MyBase.New(lapiWin, lKalendarKalendar)
         Me.UnitOfWorkGoogle = lUnit
         Me.NastavParametreKalendara()
@@ -157,7 +157,7 @@ Public Class GoogleKalendar : Inherits ObneDor.Fw.Win.GoogleKalendarFw
     Public KalendarNazov As String
 
     Private Sub NastavParametreKalendara()
-        Dim AplikaciaSelneRix As Data.AplikaciaDataSelnerix = Me.AplikaciaWin.AplikaciaData
+        Dim AplikaciaSelneRix As AplikaciaDataSelnerix = Me.AplikaciaWin.AplikaciaData
         KalendarNazov = AplikaciaSelneRix.Nastavenia.Uzivatel.GmailKalendar
         ' Both settings get one extra day. For example, Plus 30 and Minus 7 give a range from now
         ' minus 8 days to now plus 31 days.
