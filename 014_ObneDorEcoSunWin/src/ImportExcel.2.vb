@@ -70,24 +70,24 @@ Partial Public Class ImportExcel : Inherits ImportXlsDX
         ' Sposob importu: 0 = udaje do zaznamu v DB ak su zadane do Excela. 1 = udaje do zaznamu v DB len ak su prazdne
         nTypExcelImportu = lTypExcelImportu
         Select Case lTypExcelImportu
-            Case TypExcelImportu.Uzivatelia
+            Case TypExcelImportu.XlsImportUzivatelia
                 ImportXlsUzivatelia(OpenFileDialog)
-            Case TypExcelImportu.Organizacie
+            Case TypExcelImportu.XlsImportOrganizacie
                 ImportXlsOrganizacie(OpenFileDialog, sposobImportu)
-            Case TypExcelImportu.Organizacie2 : ImportXlsOrganizacie2(OpenFileDialog)
-            Case TypExcelImportu.Osoby : ImportXlsOsoby(OpenFileDialog)
-            Case TypExcelImportu.Zariadenia : ImportXlsZariadenia(OpenFileDialog)
-            Case TypExcelImportu.Aktivity : ImportXlsAktivity(OpenFileDialog)
-            Case TypExcelImportu.SpisKlientPripad : ImportXlsPripady(OpenFileDialog)
-            Case TypExcelImportu.SpisKlient : ImportXlsSpisyKlientiProtistrany(OpenFileDialog, eSpisTyp.Klient)
-            Case TypExcelImportu.SpisProtistrana : ImportXlsSpisyKlientiProtistrany(OpenFileDialog, eSpisTyp.Protistrana)
-            Case TypExcelImportu.Praca : ImportXLSPrace(OpenFileDialog)
-            Case TypExcelImportu.Prevadzky : ImportXlsPrevadzky(OpenFileDialog)
-            Case TypExcelImportu.SaldoDokladov : XlsImportSaldoDokladov(OpenFileDialog, False)
+            Case TypExcelImportu.XlsImportOrganizacie2 : ImportXlsOrganizacie2(OpenFileDialog)
+            Case TypExcelImportu.XlsImportOsoby : ImportXlsOsoby(OpenFileDialog)
+            Case TypExcelImportu.XlsImportZariadenia : ImportXlsZariadenia(OpenFileDialog)
+            Case TypExcelImportu.XlsImportAktivity : ImportXlsAktivity(OpenFileDialog)
+            Case TypExcelImportu.XlsImportPripady : ImportXlsPripady(OpenFileDialog)
+            Case TypExcelImportu.XlsImportSpisyKlienti : ImportXlsSpisyKlientiProtistrany(OpenFileDialog, eSpisTyp.Klient)
+            Case TypExcelImportu.XlsImportSpisyProtistrany : ImportXlsSpisyKlientiProtistrany(OpenFileDialog, eSpisTyp.Protistrana)
+            Case TypExcelImportu.XlsImportPraca : ImportXLSPrace(OpenFileDialog)
+            Case TypExcelImportu.XlsImportPrevadzky : ImportXlsPrevadzky(OpenFileDialog)
+            Case TypExcelImportu.XlsImportSaldoDokladov : XlsImportSaldoDokladov(OpenFileDialog, False)
             Case TypExcelImportu.TypizaciaSkoleni : ImportXlsTypizaciaSkoleni(OpenFileDialog)
-            Case TypExcelImportu.STRUK_hosp_strediska : ImportXlsHospodarskeStrediska(OpenFileDialog)
-            Case TypExcelImportu.Pocitadla : ImportXLSPocitadla(OpenFileDialog, sposobImportu)
-            Case TypExcelImportu.Import_ODBYT_Pomesiacoch : ImportXlsOdbytPoMesiacoch(OpenFileDialog)
+            Case TypExcelImportu.XlsImportHS : ImportXlsHospodarskeStrediska(OpenFileDialog)
+            Case TypExcelImportu.XlsImportProPocitadla : ImportXLSPocitadla(OpenFileDialog, sposobImportu)
+            Case TypExcelImportu.XlsImportOdbytuPoMesiacoch : ImportXlsOdbytPoMesiacoch(OpenFileDialog)
         End Select
 
         CleanUp()

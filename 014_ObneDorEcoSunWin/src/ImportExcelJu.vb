@@ -22,22 +22,22 @@ Friend Class ImportExcelJu
 		nTypExcelImportu = lTypExcelImportu
 
 		Select Case lTypExcelImportu
-			Case TypExcelImportu.eHospodarskeStrediska
+			Case TypExcelImportu.XlsImportHS
 				ImportXlsHospodarskeStrediska(OpenFileDialog)
 
-			Case TypExcelImportu.eUctovnyDennik
+			Case TypExcelImportu.XlsImportPuUctovnyDennik
 				ImportXlsUctovnyDennik(OpenFileDialog)
 
-			Case TypExcelImportu.ePolozkyPD
+			Case TypExcelImportu.XlsImportPenaznyDennikPol
 				ImportXlsPolozkyPD(OpenFileDialog)
 
-			Case TypExcelImportu.eMajetokOdpisovany
+			Case TypExcelImportu.XlsImportPuMajetokOdpisovany
 				ImportXlsMajetokOdpisovany(OpenFileDialog)
 
-			Case TypExcelImportu.eMajetokOdpisovanyPohyby
+			Case TypExcelImportu.XlsImportPuMajetokOdpisovanyPohyby
 				ImportXlsMajetokOdpisovanyPohyby(OpenFileDialog)
 
-			Case TypExcelImportu.eMajetokOstatny
+			Case TypExcelImportu.XlsImportPuMajetokOstatny
 				ImportXlsMajetokOstatny(OpenFileDialog)
 
 			Case Else

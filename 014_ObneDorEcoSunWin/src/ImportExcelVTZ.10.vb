@@ -97,19 +97,19 @@ Partial Public Class ImportExcelVTZ
         'Elektrické, Plynové, Tlakové, Zdvíhacie
         Select Case c_DruhZariadenia
             Case "Elektrické"
-                druhZariadenia = EnumDruhVTZ.EZ
+                druhZariadenia = EnumDruhVTZ.Elektrické
                 KodDruhuZariadenia = "EZ"
             Case "Plynové"
-                druhZariadenia = EnumDruhVTZ.PZ
+                druhZariadenia = EnumDruhVTZ.Plynové
                 KodDruhuZariadenia = "PZ"
             Case "Tlakové"
-                druhZariadenia = EnumDruhVTZ.TZ
+                druhZariadenia = EnumDruhVTZ.Tlakové
                 KodDruhuZariadenia = "TZ"
             Case "Zdvíhacie"
-                druhZariadenia = EnumDruhVTZ.ZZ
+                druhZariadenia = EnumDruhVTZ.Zdvíhacie
                 KodDruhuZariadenia = "ZZ"
             Case Else
-                druhZariadenia = EnumDruhVTZ.EZ
+                druhZariadenia = EnumDruhVTZ.Elektrické
                 KodDruhuZariadenia = "EZ"
         End Select
 
@@ -301,11 +301,11 @@ Partial Public Class ImportExcelVTZ
                     ' PrehliadkaJedna.
                     If Not (druhPrehliadky Is Nothing) AndAlso druhPrehliadky.Nazov.Equals("Certifikácia") Then
                         objPrehliadka = VytvorNovuPrehliadku(uow, objZariadenie, druhPrehliadky)
-                    ElseIf druhZariadenia = EnumDruhVTZ.EZ AndAlso Not druhPrehliadky Is Nothing AndAlso druhPrehliadky.Nazov.Equals("Opakovaná úradná skúška") Then
+                    ElseIf druhZariadenia = EnumDruhVTZ.Elektrické AndAlso Not druhPrehliadky Is Nothing AndAlso druhPrehliadky.Nazov.Equals("Opakovaná úradná skúška") Then
                         objPrehliadka = VytvorNovuPrehliadku(uow, objZariadenie, druhPrehliadky)
-                    ElseIf druhZariadenia = EnumDruhVTZ.TZ AndAlso objZariadenie.Skupina.SkupinaKod = "B/b" AndAlso Not druhPrehliadky Is Nothing AndAlso druhPrehliadky.Nazov.Equals("Opakovaná úradná skúška") Then
+                    ElseIf druhZariadenia = EnumDruhVTZ.Tlakové AndAlso objZariadenie.Skupina.SkupinaKod = "B/b" AndAlso Not druhPrehliadky Is Nothing AndAlso druhPrehliadky.Nazov.Equals("Opakovaná úradná skúška") Then
                         objPrehliadka = VytvorNovuPrehliadku(uow, objZariadenie, druhPrehliadky)
-                    ElseIf druhZariadenia = EnumDruhVTZ.ZZ AndAlso Not druhPrehliadky Is Nothing AndAlso druhPrehliadky.Nazov.Equals("Odborná skúška elektrického zariadenia") Then
+                    ElseIf druhZariadenia = EnumDruhVTZ.Zdvíhacie AndAlso Not druhPrehliadky Is Nothing AndAlso druhPrehliadky.Nazov.Equals("Odborná skúška elektrického zariadenia") Then
                         objPrehliadka = VytvorNovuPrehliadku(uow, objZariadenie, druhPrehliadky)
                     ElseIf Not String.IsNullOrEmpty(reviznaSprava) AndAlso reviznaSprava.Equals("Revízna správa") Then
                         objPrehliadka = VytvorNovuPrehliadku(uow, objZariadenie, druhPrehliadky)
@@ -435,8 +435,8 @@ Partial Public Class ImportExcelVTZ
 
 
                     ' Definujem  kategória správy
-                    If objZariadenie.DruhVtz = EnumDruhVTZ.EZ Then
-                        kategReviznejSpravy = GetKategRevSpravy(EnumDruhVTZ.EZ, "Stroje", uow, True)
+                    If objZariadenie.DruhVtz = EnumDruhVTZ.Elektrické Then
+                        kategReviznejSpravy = GetKategRevSpravy(EnumDruhVTZ.Elektrické, "Stroje", uow, True)
                     Else
                         kategReviznejSpravy = GetKategRevSpravy(druhZariadenia, objZariadenie.Skupina.SkupinaKod, uow, True)
                     End If
@@ -491,13 +491,13 @@ Partial Public Class ImportExcelVTZ
                 If text_Stav = "VYR" Then
                     objZariadenie.Stav = objPrehliadka.StavZariadenia
 
-                    If objZariadenie.DruhVtz = EnumDruhVTZ.EZ Then
+                    If objZariadenie.DruhVtz = EnumDruhVTZ.Elektrické Then
                         DirectCast(CObj(objZariadenie), tVtzZariadenieElektricke).VyhovujePrevadzke = False
-                    ElseIf objZariadenie.DruhVtz = EnumDruhVTZ.ZZ Then
+                    ElseIf objZariadenie.DruhVtz = EnumDruhVTZ.Zdvíhacie Then
                         DirectCast(CObj(objZariadenie), tVtzZariadenieZdvihacie).VyhovujePrevadzke = False
-                    ElseIf objZariadenie.DruhVtz = EnumDruhVTZ.TZ Then
+                    ElseIf objZariadenie.DruhVtz = EnumDruhVTZ.Tlakové Then
                         DirectCast(CObj(objZariadenie), tVtzZariadenieTlakove).VyhovujePrevadzke = False
-                    ElseIf objZariadenie.DruhVtz = EnumDruhVTZ.PZ Then
+                    ElseIf objZariadenie.DruhVtz = EnumDruhVTZ.Plynové Then
                         DirectCast(CObj(objZariadenie), tVtzZariadeniePlynove).VyhovujePrevadzke = False
                     End If
                 Else

@@ -26,15 +26,15 @@ Partial Public Class ImportExcelVTZ
 
         ' Any kind without its own case reads the gas section, the same as Plynove.
         Select Case druhUtz
-            Case EnumDruhUTZ.Doprava
+            Case EnumDruhUTZ.Dopravné
                 NacitanaXmlKonfiguraciaSectionCesta = "ImportXLS/ZariadeniaDopravneUTZ/"
-            Case EnumDruhUTZ.Elektricke
+            Case EnumDruhUTZ.Elektrické
                 NacitanaXmlKonfiguraciaSectionCesta = "ImportXLS/ZariadeniaElektrickeUTZ/"
-            Case EnumDruhUTZ.Plynove
+            Case EnumDruhUTZ.Plynové
                 NacitanaXmlKonfiguraciaSectionCesta = "ImportXLS/ZariadeniaPlynoveRENNOLOR/"
-            Case EnumDruhUTZ.Tlakove
+            Case EnumDruhUTZ.Tlakové
                 NacitanaXmlKonfiguraciaSectionCesta = "ImportXLS/ZariadeniaTlakoveRENNOLOR/"
-            Case EnumDruhUTZ.Zdvihacie
+            Case EnumDruhUTZ.Zdvíhacie
                 NacitanaXmlKonfiguraciaSectionCesta = "ImportXLS/ZariadeniaZdvihacieRENNOLOR/"
             Case Else
                 NacitanaXmlKonfiguraciaSectionCesta = "ImportXLS/ZariadeniaPlynoveRENNOLOR/"
@@ -103,7 +103,7 @@ Partial Public Class ImportExcelVTZ
 
         Select Case druhUtz
 
-            Case EnumDruhUTZ.Elektricke
+            Case EnumDruhUTZ.Elektrické
 
                 stlpecDruhElektrickehoZariadenia = GetNodeValue(xDoc, cestaKonfiguracieStlpcov, "DruhElektrickehoZariadenia")
                 stlpecMenoviteNapatie = GetNodeValue(xDoc, cestaKonfiguracieStlpcov, "MenoviteNapatie")
@@ -113,7 +113,7 @@ Partial Public Class ImportExcelVTZ
                 stlpecTriedaOchrany = GetNodeValue(xDoc, cestaKonfiguracieStlpcov, "TriedaOchrany")
                 stlpecSkupinaCYREZA = GetNodeValue(xDoc, cestaKonfiguracieStlpcov, "SkupinaCYREZA")
 
-            Case EnumDruhUTZ.Plynove
+            Case EnumDruhUTZ.Plynové
 
                 stlpecDruhPlynu = GetNodeValue(xDoc, cestaKonfiguracieStlpcov, "DruhPlynu")
                 stlpecNajvyssiPracovnyTlak = GetNodeValue(xDoc, cestaKonfiguracieStlpcov, "NajvyssiPracovnyTlak")
@@ -122,7 +122,7 @@ Partial Public Class ImportExcelVTZ
                 stlpecVykon = GetNodeValue(xDoc, cestaKonfiguracieStlpcov, "Vykon")
                 stlpecObsahChladiva = GetNodeValue(xDoc, cestaKonfiguracieStlpcov, "ObsahChladiva")
 
-            Case EnumDruhUTZ.Tlakove
+            Case EnumDruhUTZ.Tlakové
 
                 stlpecNajvyssiPracovnyTlak = GetNodeValue(xDoc, cestaKonfiguracieStlpcov, "NajvyssiPracovnyTlak")
                 stlpecSkusobnyTlak = GetNodeValue(xDoc, cestaKonfiguracieStlpcov, "SkusobnyTlak")
@@ -130,7 +130,7 @@ Partial Public Class ImportExcelVTZ
                 stlpecVnutornyObjem = GetNodeValue(xDoc, cestaKonfiguracieStlpcov, "VnutornyObjem")
                 stlpecBezpecnostnePrislusenstvo = GetNodeValue(xDoc, cestaKonfiguracieStlpcov, "BezpecnostnePrislusenstvo")
 
-            Case EnumDruhUTZ.Doprava, EnumDruhUTZ.Zdvihacie
+            Case EnumDruhUTZ.Dopravné, EnumDruhUTZ.Zdvíhacie
 
                 stlpecNosnost = GetNodeValue(xDoc, cestaKonfiguracieStlpcov, "Nosnost")
                 stlpecZdvih = GetNodeValue(xDoc, cestaKonfiguracieStlpcov, "Zdvih")
@@ -220,15 +220,15 @@ Partial Public Class ImportExcelVTZ
                 ' the same as Plynove. The tuple names tZariadenie.EvidencneCislo, the field
                 ' the generated value is stored in.
                 Select Case druhUtz
-                    Case EnumDruhUTZ.Doprava
+                    Case EnumDruhUTZ.Dopravné
                         evidencneCislo = DataSpolFun.DoplnEanOver(uow, "10", Nothing, duplicitnaKontrolaEanKriteria)
-                    Case EnumDruhUTZ.Elektricke
+                    Case EnumDruhUTZ.Elektrické
                         evidencneCislo = DataSpolFun.DoplnEanOver(uow, "20", Nothing, duplicitnaKontrolaEanKriteria)
-                    Case EnumDruhUTZ.Plynove
+                    Case EnumDruhUTZ.Plynové
                         evidencneCislo = DataSpolFun.DoplnEanOver(uow, "30", Nothing, duplicitnaKontrolaEanKriteria)
-                    Case EnumDruhUTZ.Tlakove
+                    Case EnumDruhUTZ.Tlakové
                         evidencneCislo = DataSpolFun.DoplnEanOver(uow, "40", Nothing, duplicitnaKontrolaEanKriteria)
-                    Case EnumDruhUTZ.Zdvihacie
+                    Case EnumDruhUTZ.Zdvíhacie
                         evidencneCislo = DataSpolFun.DoplnEanOver(uow, "50", Nothing, duplicitnaKontrolaEanKriteria)
                     Case Else
                         evidencneCislo = DataSpolFun.DoplnEanOver(uow, "30", Nothing, duplicitnaKontrolaEanKriteria)
@@ -403,9 +403,9 @@ Partial Public Class ImportExcelVTZ
             nazovSkupinaUtz = Microsoft.VisualBasic.Left(nazovSkupinaUtz, oAplikaciaData.GetMaxPropertySize(GetType(ObneDor.EcoSun.Data.tSkupinaUtz), "SkupinaNazov", False))
             ' Only E2/Ec is passed 60; every other group gets 24.
             If kodSkupinaUtz = "E2/Ec" Then
-                nacitavanaSkupinaUtz = GetSkupinaUTZByKod(EnumDruhUTZ.Elektricke, kodSkupinaUtz, nazovSkupinaUtz, 60, uow, True)
+                nacitavanaSkupinaUtz = GetSkupinaUTZByKod(EnumDruhUTZ.Elektrické, kodSkupinaUtz, nazovSkupinaUtz, 60, uow, True)
             Else
-                nacitavanaSkupinaUtz = GetSkupinaUTZByKod(EnumDruhUTZ.Elektricke, kodSkupinaUtz, nazovSkupinaUtz, 24, uow, True)
+                nacitavanaSkupinaUtz = GetSkupinaUTZByKod(EnumDruhUTZ.Elektrické, kodSkupinaUtz, nazovSkupinaUtz, 24, uow, True)
             End If
 
             ' DATA ŠPECIFICKÉ PRE DRUHU UTZ
@@ -441,7 +441,7 @@ Partial Public Class ImportExcelVTZ
 
 
             Select Case druhUtz
-                Case EnumDruhUTZ.Elektricke
+                Case EnumDruhUTZ.Elektrické
 
                     DruhElektrickehoZariadeniaText = GetCellValue(sheet, riadok, stlpecDruhElektrickehoZariadenia)
                     MenoviteNapatieText = GetCellValue(sheet, riadok, stlpecMenoviteNapatie)
@@ -451,7 +451,7 @@ Partial Public Class ImportExcelVTZ
                     TriedaOchranyText = GetCellValue(sheet, riadok, stlpecTriedaOchrany)
                     SkupinaCYREZAText = GetCellValue(sheet, riadok, stlpecSkupinaCYREZA)
 
-                Case EnumDruhUTZ.Plynove
+                Case EnumDruhUTZ.Plynové
 
                     DruhPlynuText = GetCellValue(sheet, riadok, stlpecDruhPlynu)
                     MaxPrevTlakText = GetCellValue(sheet, riadok, stlpecNajvyssiPracovnyTlak)
@@ -460,7 +460,7 @@ Partial Public Class ImportExcelVTZ
                     VykonTepenehoSystemuText = GetCellValue(sheet, riadok, stlpecVykon)
                     obsahChladivaKotlaText = GetCellValue(sheet, riadok, stlpecObsahChladiva)
 
-                Case EnumDruhUTZ.Tlakove
+                Case EnumDruhUTZ.Tlakové
 
                     MaxPrevTlakText = GetCellValue(sheet, riadok, stlpecNajvyssiPracovnyTlak)
                     PretlakPlusText = GetCellValue(sheet, riadok, stlpecSkusobnyTlak)
@@ -468,7 +468,7 @@ Partial Public Class ImportExcelVTZ
                     ObjemText = GetCellValue(sheet, riadok, stlpecVnutornyObjem)
                     DanieJerabyBezpecnostnePrislText = GetCellValue(sheet, riadok, stlpecBezpecnostnePrislusenstvo)
 
-                Case EnumDruhUTZ.Doprava, EnumDruhUTZ.Zdvihacie
+                Case EnumDruhUTZ.Dopravné, EnumDruhUTZ.Zdvíhacie
 
                     NosnostText = GetCellValue(sheet, riadok, stlpecNosnost)
                     ZdvihText = GetCellValue(sheet, riadok, stlpecZdvih)
@@ -482,7 +482,7 @@ Partial Public Class ImportExcelVTZ
             ' Ak je definovaný EAN, pokus si načítať existujúci záznam
             evidencneCislo = Microsoft.VisualBasic.Left(evidencneCislo, oAplikaciaData.GetMaxPropertySize(GetType(ObneDor.EcoSun.Data.tZariadenie), "EvidencneCislo", False))
             Select Case druhUtz
-                Case EnumDruhUTZ.Doprava
+                Case EnumDruhUTZ.Dopravné
                     ' A device whose number already exists is skipped without being updated.
                     ' The lookup covers only the subtype being imported, so a device of
                     ' another kind with the same number is not found.
@@ -501,7 +501,7 @@ Partial Public Class ImportExcelVTZ
 
                     nacitavaneZariadenie = nacitavanaUtzZariadenieDopravne
 
-                Case EnumDruhUTZ.Elektricke
+                Case EnumDruhUTZ.Elektrické
                     nacitavanaUtzZariadenieElektricke = uow.FindObject(Of tUtzZariadenieElektricke)(CriteriaOperator.Parse("EvidencneCislo=?", evidencneCislo))
 
                     If nacitavanaUtzZariadenieElektricke Is Nothing Then
@@ -517,7 +517,7 @@ Partial Public Class ImportExcelVTZ
 
                     nacitavaneZariadenie = nacitavanaUtzZariadenieElektricke
 
-                Case EnumDruhUTZ.Plynove
+                Case EnumDruhUTZ.Plynové
                     nacitavanaUtzZariadeniePlynove = uow.FindObject(Of tUtzZariadeniePlynove)(CriteriaOperator.Parse("EvidencneCislo=?", evidencneCislo))
 
                     If nacitavanaUtzZariadeniePlynove Is Nothing Then
@@ -532,7 +532,7 @@ Partial Public Class ImportExcelVTZ
                     End If
 
                     nacitavaneZariadenie = nacitavanaUtzZariadeniePlynove
-                Case EnumDruhUTZ.Tlakove
+                Case EnumDruhUTZ.Tlakové
                     nacitavanaUtzZariadenieTlakove = uow.FindObject(Of tUtzZariadenieTlakove)(CriteriaOperator.Parse("EvidencneCislo=?", evidencneCislo))
 
                     If nacitavanaUtzZariadenieTlakove Is Nothing Then
@@ -547,7 +547,7 @@ Partial Public Class ImportExcelVTZ
                     End If
 
                     nacitavaneZariadenie = nacitavanaUtzZariadenieTlakove
-                Case EnumDruhUTZ.Zdvihacie
+                Case EnumDruhUTZ.Zdvíhacie
                     nacitavanaUtzZariadenieZdvihacie = uow.FindObject(Of tUtzZariadenieZdvihacie)(CriteriaOperator.Parse("EvidencneCislo=?", evidencneCislo))
 
                     If nacitavanaUtzZariadenieZdvihacie Is Nothing Then
@@ -610,7 +610,7 @@ Partial Public Class ImportExcelVTZ
 
             Select Case druhUtz
 
-                Case EnumDruhUTZ.Doprava
+                Case EnumDruhUTZ.Dopravné
 
                     nacitavanaUtzZariadenieDopravne.UmiestnenieObjekt = nacitavanyObjektumiestnenie
                     nacitavanaUtzZariadenieDopravne.VyhovujePrevadzke = True
@@ -660,7 +660,7 @@ Partial Public Class ImportExcelVTZ
                     'DruhPohonu 
                     nacitavanaUtzZariadenieDopravne.DruhPohonu = Microsoft.VisualBasic.Left(DruhPohonuText, oAplikaciaData.GetMaxPropertySize(GetType(tUtzZariadenieDopravne), "ZdvihPohon", False))
 
-                Case EnumDruhUTZ.Elektricke
+                Case EnumDruhUTZ.Elektrické
                     nacitavanaUtzZariadenieElektricke.UmiestnenieObjekt = nacitavanyObjektumiestnenie
                     nacitavanaUtzZariadenieElektricke.VyhovujePrevadzke = True
 
@@ -714,7 +714,7 @@ Partial Public Class ImportExcelVTZ
                     nacitavanaUtzZariadenieElektricke.TriedaOchrany = TriedaOchranyText
                     nacitavanaUtzZariadenieElektricke.SkupinaCYREZA = SkupinaCYREZAText
 
-                Case EnumDruhUTZ.Plynove
+                Case EnumDruhUTZ.Plynové
                     nacitavanaUtzZariadeniePlynove.UmiestnenieObjekt = nacitavanyObjektumiestnenie
                     nacitavanaUtzZariadeniePlynove.VyhovujePrevadzke = True
                     nacitavanaUtzZariadeniePlynove.DruhPlynu = DruhPlynuText
@@ -725,7 +725,7 @@ Partial Public Class ImportExcelVTZ
                     If Not String.IsNullOrEmpty(VykonTepenehoSystemuText) Then nacitavanaUtzZariadeniePlynove.Vykon = CDec(VykonTepenehoSystemuText)
                     If Not String.IsNullOrEmpty(obsahChladivaKotlaText) Then nacitavanaUtzZariadeniePlynove.ObsahChladiva = CDec(obsahChladivaKotlaText)
 
-                Case EnumDruhUTZ.Tlakove
+                Case EnumDruhUTZ.Tlakové
                     nacitavanaUtzZariadenieTlakove.UmiestnenieObjekt = nacitavanyObjektumiestnenie
                     nacitavanaUtzZariadenieTlakove.VyhovujePrevadzke = True
 
@@ -781,7 +781,7 @@ Partial Public Class ImportExcelVTZ
                         nacitavanaUtzZariadenieTlakove.BezpecnostnePrislusenstvo = DanieJerabyBezpecnostnePrisl.Rtf
                     End If
 
-                Case EnumDruhUTZ.Zdvihacie
+                Case EnumDruhUTZ.Zdvíhacie
 
                     nacitavanaUtzZariadenieZdvihacie.UmiestnenieObjekt = nacitavanyObjektumiestnenie
                     nacitavanaUtzZariadenieZdvihacie.VyhovujePrevadzke = True
@@ -855,19 +855,19 @@ Partial Public Class ImportExcelVTZ
             Dim definicieprehliadok As New XPCollectionSun(uow, GetType(tUtzCisDefiniciaPrehliadky), CriteriaOperator.Parse("DruhUtz = ? AND SkupinaUtz = ?", druhUtz, nacitavanaSkupinaUtz))
             If definicieprehliadok.Count > 0 Then
                 Select Case druhUtz
-                    Case EnumDruhUTZ.Doprava
+                    Case EnumDruhUTZ.Dopravné
                         'prida definiciu prehliadky podla skupiny zariadenia
                         VypocetDefiniciiPrehliadokUTZ(uow, definicieprehliadok, nacitavanaUtzZariadenieDopravne, False)
-                    Case EnumDruhUTZ.Elektricke
+                    Case EnumDruhUTZ.Elektrické
                         'prida definiciu prehliadky podla skupiny zariadenia
                         VypocetDefiniciiPrehliadokUTZ(uow, definicieprehliadok, nacitavanaUtzZariadenieElektricke, False)
-                    Case EnumDruhUTZ.Plynove
+                    Case EnumDruhUTZ.Plynové
                         'prida definiciu prehliadky podla skupiny zariadenia
                         VypocetDefiniciiPrehliadokUTZ(uow, definicieprehliadok, nacitavanaUtzZariadeniePlynove, False)
-                    Case EnumDruhUTZ.Tlakove
+                    Case EnumDruhUTZ.Tlakové
                         'prida definiciu prehliadky podla skupiny zariadenia
                         VypocetDefiniciiPrehliadokUTZ(uow, definicieprehliadok, nacitavanaUtzZariadenieTlakove, False)
-                    Case EnumDruhUTZ.Zdvihacie
+                    Case EnumDruhUTZ.Zdvíhacie
                         'prida definiciu prehliadky podla skupiny zariadenia
                         VypocetDefiniciiPrehliadokUTZ(uow, definicieprehliadok, nacitavanaUtzZariadenieZdvihacie, False)
                 End Select
@@ -877,15 +877,15 @@ Partial Public Class ImportExcelVTZ
             End If
 
             Select Case druhUtz
-                Case EnumDruhUTZ.Doprava
+                Case EnumDruhUTZ.Dopravné
                     nacitavanaUtzZariadenieDopravne.Save()
-                Case EnumDruhUTZ.Elektricke
+                Case EnumDruhUTZ.Elektrické
                     nacitavanaUtzZariadenieElektricke.Save()
-                Case EnumDruhUTZ.Plynove
+                Case EnumDruhUTZ.Plynové
                     nacitavanaUtzZariadeniePlynove.Save()
-                Case EnumDruhUTZ.Tlakove
+                Case EnumDruhUTZ.Tlakové
                     nacitavanaUtzZariadenieTlakove.Save()
-                Case EnumDruhUTZ.Zdvihacie
+                Case EnumDruhUTZ.Zdvíhacie
                     nacitavanaUtzZariadenieZdvihacie.Save()
             End Select
 

@@ -95,23 +95,23 @@ Partial Public Class ImportExcelVTZ
         ' imported as electrical.
         Select Case cDruhZariadeniaBunka
             Case "Dopravné"
-                eDruh = EnumDruhUTZ.Dopravne
+                eDruh = EnumDruhUTZ.Dopravné
                 ' The abbreviation is used only to build codes for new defect types.
                 cZkratkaUTZ = "DZ"
             Case "Elektrické"
-                eDruh = EnumDruhUTZ.Elektricke
+                eDruh = EnumDruhUTZ.Elektrické
                 cZkratkaUTZ = "EZ"
             Case "Plynové"
-                eDruh = EnumDruhUTZ.Plynove
+                eDruh = EnumDruhUTZ.Plynové
                 cZkratkaUTZ = "PZ"
             Case "Tlakové"
-                eDruh = EnumDruhUTZ.Tlakove
+                eDruh = EnumDruhUTZ.Tlakové
                 cZkratkaUTZ = "TZ"
             Case "Zdvíhacie"
-                eDruh = EnumDruhUTZ.Zdvihacie
+                eDruh = EnumDruhUTZ.Zdvíhacie
                 cZkratkaUTZ = "ZZ"
             Case Else
-                eDruh = EnumDruhUTZ.Elektricke
+                eDruh = EnumDruhUTZ.Elektrické
                 cZkratkaUTZ = "EZ"
         End Select
 
@@ -297,11 +297,11 @@ Partial Public Class ImportExcelVTZ
                     oZariadenie = unit.FindObject(Of tZariadenie)(CriteriaOperator.Parse("EvidencneCislo=?", cEvCislo))
                     If oDruhPrehliadky IsNot Nothing AndAlso oDruhPrehliadky.Nazov.Equals("Certifikácia") Then
                         oPrehliadkaUTZ = VytvorNovuPrehliadkuUTZ(unit, oZariadenie, oDruhPrehliadky)
-                    ElseIf eDruh = EnumDruhUTZ.Elektricke AndAlso oDruhPrehliadky IsNot Nothing AndAlso oDruhPrehliadky.Nazov.Equals("Opakovaná úradná skúška") Then
+                    ElseIf eDruh = EnumDruhUTZ.Elektrické AndAlso oDruhPrehliadky IsNot Nothing AndAlso oDruhPrehliadky.Nazov.Equals("Opakovaná úradná skúška") Then
                         oPrehliadkaUTZ = VytvorNovuPrehliadkuUTZ(unit, oZariadenie, oDruhPrehliadky)
-                    ElseIf eDruh = EnumDruhUTZ.Tlakove AndAlso oZariadenie.Skupina IsNot Nothing AndAlso oZariadenie.Skupina.SkupinaKod = "B/b" AndAlso oDruhPrehliadky IsNot Nothing AndAlso oDruhPrehliadky.Nazov.Equals("Opakovaná úradná skúška") Then
+                    ElseIf eDruh = EnumDruhUTZ.Tlakové AndAlso oZariadenie.Skupina IsNot Nothing AndAlso oZariadenie.Skupina.SkupinaKod = "B/b" AndAlso oDruhPrehliadky IsNot Nothing AndAlso oDruhPrehliadky.Nazov.Equals("Opakovaná úradná skúška") Then
                         oPrehliadkaUTZ = VytvorNovuPrehliadkuUTZ(unit, oZariadenie, oDruhPrehliadky)
-                    ElseIf eDruh = EnumDruhUTZ.Zdvihacie AndAlso oDruhPrehliadky IsNot Nothing AndAlso oDruhPrehliadky.Nazov.Equals("Odborná skúška elektrického zariadenia") Then
+                    ElseIf eDruh = EnumDruhUTZ.Zdvíhacie AndAlso oDruhPrehliadky IsNot Nothing AndAlso oDruhPrehliadky.Nazov.Equals("Odborná skúška elektrického zariadenia") Then
                         oPrehliadkaUTZ = VytvorNovuPrehliadkuUTZ(unit, oZariadenie, oDruhPrehliadky)
                     ElseIf Not String.IsNullOrEmpty(cReviznaSpravaBunka) AndAlso cReviznaSpravaBunka.Equals("Revízna správa") Then
                         oPrehliadkaUTZ = VytvorNovuPrehliadkuUTZ(unit, oZariadenie, oDruhPrehliadky)
@@ -429,15 +429,15 @@ Partial Public Class ImportExcelVTZ
                     ' DruhUtz.
                     If cStavBunka = "VYR" Then
                         oZariadenie.Stav = oPrehliadkaUTZ.StavZariadenia
-                        If oZariadenie.DruhUtz = EnumDruhUTZ.Dopravne Then
+                        If oZariadenie.DruhUtz = EnumDruhUTZ.Dopravné Then
                             CType(oZariadenie, tUtzZariadenieDopravne).VyhovujePrevadzke = False
-                        ElseIf oZariadenie.DruhUtz = EnumDruhUTZ.Elektricke Then
+                        ElseIf oZariadenie.DruhUtz = EnumDruhUTZ.Elektrické Then
                             CType(oZariadenie, tUtzZariadenieElektricke).VyhovujePrevadzke = False
-                        ElseIf (oZariadenie.DruhUtz = EnumDruhUTZ.Zdvihacie) Then
+                        ElseIf (oZariadenie.DruhUtz = EnumDruhUTZ.Zdvíhacie) Then
                             CType(oZariadenie, tUtzZariadenieZdvihacie).VyhovujePrevadzke = False
-                        ElseIf (oZariadenie.DruhUtz = EnumDruhUTZ.Tlakove) Then
+                        ElseIf (oZariadenie.DruhUtz = EnumDruhUTZ.Tlakové) Then
                             CType(oZariadenie, tUtzZariadenieTlakove).VyhovujePrevadzke = False
-                        ElseIf oZariadenie.DruhUtz = EnumDruhUTZ.Plynove Then
+                        ElseIf oZariadenie.DruhUtz = EnumDruhUTZ.Plynové Then
                             CType(oZariadenie, tUtzZariadeniePlynove).VyhovujePrevadzke = False
                         End If
                     Else
@@ -529,15 +529,15 @@ Partial Public Class ImportExcelVTZ
         ' Only four kinds are handled here, and an unrecognised value falls back to electrical.
         Select Case cDruhZariadeniaBunka
             Case "Elektrické"
-                eDruh = EnumDruhVTZ.Elektricke
+                eDruh = EnumDruhVTZ.Elektrické
             Case "Plynové"
-                eDruh = EnumDruhVTZ.Plynove
+                eDruh = EnumDruhVTZ.Plynové
             Case "Tlakové"
-                eDruh = EnumDruhVTZ.Tlakove
+                eDruh = EnumDruhVTZ.Tlakové
             Case "Zdvíhacie"
-                eDruh = EnumDruhVTZ.Zdvihacie
+                eDruh = EnumDruhVTZ.Zdvíhacie
             Case Else
-                eDruh = EnumDruhVTZ.Elektricke
+                eDruh = EnumDruhVTZ.Elektrické
         End Select
 
         If (Not Info.Yn($"Importovať prílohy prehliadok pre '{eDruh.ToString}' zariadenia ({nPocetRiadkov.ToString} adresárov) ?")) Then Return

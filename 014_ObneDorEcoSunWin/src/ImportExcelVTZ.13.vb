@@ -37,7 +37,7 @@ Partial Public Class ImportExcelVTZ
 		Dim colReviznyTechnik As String = GetNodeValue(xDoc, nodePrefixStlpce, "ReviznyTechnik")
 		Dim colInterval As String = GetNodeValue(xDoc, nodePrefixStlpce, "Interval")
 
-		Dim druhVtz As EnumDruhVTZ = EnumDruhVTZ.ZariadenieElektricke
+		Dim druhVtz As EnumDruhVTZ = EnumDruhVTZ.Elektrické
 		Dim typCiselnika As EnumTypCiselnika = EnumTypCiselnika.DefiniciePrehliadokElektrickeVTZ
 
 		Dim vtzZariadenieElektriceke As tVtzZariadenieElektricke = Nothing
@@ -148,7 +148,7 @@ Partial Public Class ImportExcelVTZ
 			DatoveFunkcieVtz.PrehliadkaJedna(vtzZariadenieElektriceke, Nothing)
 
 			'Prepis podla datumu poslednej preehliadky
-			Dim xpColPrehliadky As New XPCollectionSun(unit, GetType(tPrehliadka), CriteriaOperator.Parse("DruhVtz = ? AND Zariadenie = ? AND DruhPrehliadky = ?", EnumDruhVTZ.ZariadenieElektricke, vtzZariadenieElektriceke, cisDefPrehliadky.DruhPrehliadky))
+			Dim xpColPrehliadky As New XPCollectionSun(unit, GetType(tPrehliadka), CriteriaOperator.Parse("DruhVtz = ? AND Zariadenie = ? AND DruhPrehliadky = ?", EnumDruhVTZ.Elektrické, vtzZariadenieElektriceke, cisDefPrehliadky.DruhPrehliadky))
 			PrepisVytvorenePrehliadkyPodlaDatumuPoslednejPrehliadky(xpColPrehliadky, datumPoslednejPrehliadky, revTechnik)
 
 			' Commits per row, so rows before a failing one stay saved.

@@ -102,8 +102,8 @@ Partial Public Class ImportExcelVTZ
             ' imported, with the fixed type "Pravidelná kalibrácia". The "KZ" prefix is then
             ' used for new defect codes.
             If String.IsNullOrEmpty(sStlpecDruhPrehliadky) Then
-                If druhVtz = EnumDruhVTZ.Kalibracia Then
-                    druhPrehliadky = session.FindObject(Of tDruhPrehliadky)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=?", "DruhVtz", "Nazov"), EnumDruhVTZ.Kalibracia, "Pravidelná kalibrácia"))
+                If druhVtz = EnumDruhVTZ.Kalibrácia Then
+                    druhPrehliadky = session.FindObject(Of tDruhPrehliadky)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=?", "DruhVtz", "Nazov"), EnumDruhVTZ.Kalibrácia, "Pravidelná kalibrácia"))
                     sEvidencie = "KZ"
                 Else
                     Continue For
@@ -287,11 +287,11 @@ Partial Public Class ImportExcelVTZ
             If prehliadka Is Nothing Then
                 If Not druhPrehliadky Is Nothing AndAlso druhPrehliadky.Nazov.Equals("Certifikácia") Then
                     prehliadka = VytvorNovuPrehliadku(session, zariadenie, druhPrehliadky)
-                ElseIf druhVtz = EnumDruhVTZ.Elektricke AndAlso Not druhPrehliadky Is Nothing AndAlso druhPrehliadky.Nazov.Equals("Opakovaná úradná skúška") Then
+                ElseIf druhVtz = EnumDruhVTZ.Elektrické AndAlso Not druhPrehliadky Is Nothing AndAlso druhPrehliadky.Nazov.Equals("Opakovaná úradná skúška") Then
                     prehliadka = VytvorNovuPrehliadku(session, zariadenie, druhPrehliadky)
-                ElseIf druhVtz = EnumDruhVTZ.Tlakove AndAlso zariadenie.Skupina.SkupinaKod = "B/b" AndAlso Not druhPrehliadky Is Nothing AndAlso druhPrehliadky.Nazov.Equals("Opakovaná úradná skúška") Then
+                ElseIf druhVtz = EnumDruhVTZ.Tlakové AndAlso zariadenie.Skupina.SkupinaKod = "B/b" AndAlso Not druhPrehliadky Is Nothing AndAlso druhPrehliadky.Nazov.Equals("Opakovaná úradná skúška") Then
                     prehliadka = VytvorNovuPrehliadku(session, zariadenie, druhPrehliadky)
-                ElseIf druhVtz = EnumDruhVTZ.Zdvihacie AndAlso Not druhPrehliadky Is Nothing AndAlso druhPrehliadky.Nazov.Equals("Odborná skúška elektrického zariadenia") Then
+                ElseIf druhVtz = EnumDruhVTZ.Zdvíhacie AndAlso Not druhPrehliadky Is Nothing AndAlso druhPrehliadky.Nazov.Equals("Odborná skúška elektrického zariadenia") Then
                     prehliadka = VytvorNovuPrehliadku(session, zariadenie, druhPrehliadky)
                 ElseIf Not String.IsNullOrEmpty(sReviznaSprava) AndAlso sReviznaSprava.Equals("Revízna správa") Then
                     prehliadka = VytvorNovuPrehliadku(session, zariadenie, druhPrehliadky)
@@ -399,8 +399,8 @@ Partial Public Class ImportExcelVTZ
 
                     ' Electric devices always use the "Stroje" category. Other devices use
                     ' their group code.
-                    If zariadenie.DruhVtz = EnumDruhVTZ.Elektricke Then
-                        kategoria = GetKategRevSpravy(EnumDruhVTZ.Elektricke, "Stroje", session, True)
+                    If zariadenie.DruhVtz = EnumDruhVTZ.Elektrické Then
+                        kategoria = GetKategRevSpravy(EnumDruhVTZ.Elektrické, "Stroje", session, True)
                     Else
                         kategoria = GetKategRevSpravy(druhVtz, zariadenie.Skupina.SkupinaKod, session, True)
                     End If
@@ -451,13 +451,13 @@ Partial Public Class ImportExcelVTZ
                 ' DruhVtz matching that subtype, otherwise it throws InvalidCastException.
                 If stavZariadenia = "VYR" Then
                     zariadenie.Stav = prehliadka.StavZariadenia
-                    If zariadenie.DruhVtz = EnumDruhVTZ.Elektricke Then
+                    If zariadenie.DruhVtz = EnumDruhVTZ.Elektrické Then
                         DirectCast(zariadenie, tVtzZariadenieElektricke).VyhovujePrevadzke = False
-                    ElseIf zariadenie.DruhVtz = EnumDruhVTZ.Zdvihacie Then
+                    ElseIf zariadenie.DruhVtz = EnumDruhVTZ.Zdvíhacie Then
                         DirectCast(zariadenie, tVtzZariadenieZdvihacie).VyhovujePrevadzke = False
-                    ElseIf zariadenie.DruhVtz = EnumDruhVTZ.Tlakove Then
+                    ElseIf zariadenie.DruhVtz = EnumDruhVTZ.Tlakové Then
                         DirectCast(zariadenie, tVtzZariadenieTlakove).VyhovujePrevadzke = False
-                    ElseIf zariadenie.DruhVtz = EnumDruhVTZ.Plynove Then
+                    ElseIf zariadenie.DruhVtz = EnumDruhVTZ.Plynové Then
                         DirectCast(zariadenie, tVtzZariadeniePlynove).VyhovujePrevadzke = False
                     End If
                 Else

@@ -597,13 +597,13 @@ Partial Public Class ImportExcelVTZ
             ' link.
             Select Case zariadenieVTZ.DruhVtz
 
-                Case EnumDruhVTZ.Draha
+                Case EnumDruhVTZ.Dráha
 
                     lVypocetDefinPrehliadok.ZariadenieDraha = DirectCast(zariadenieVTZ, tVtzZariadenieDraha)
 
                     DirectCast(zariadenieVTZ, tVtzZariadenieDraha).DefiniciePrehliadok.Add(lVypocetDefinPrehliadok)
 
-                Case EnumDruhVTZ.Elektricke
+                Case EnumDruhVTZ.Elektrické
 
                     lVypocetDefinPrehliadok.ZariadenieElektricke = DirectCast(zariadenieVTZ, tVtzZariadenieElektricke)
 
@@ -615,7 +615,7 @@ Partial Public Class ImportExcelVTZ
 
                     DirectCast(zariadenieVTZ, tVtzZariadenieHydrant).DefiniciePrehliadok.Add(lVypocetDefinPrehliadok)
 
-                Case EnumDruhVTZ.Nezaradene
+                Case EnumDruhVTZ.Nezaradené
 
                     lVypocetDefinPrehliadok.ZariadenieNezaradene = DirectCast(zariadenieVTZ, tVtzZariadenieNezaradene)
 
@@ -627,13 +627,13 @@ Partial Public Class ImportExcelVTZ
 
                     DirectCast(zariadenieVTZ, tVtzZariadeniePHP).DefiniciePrehliadok.Add(lVypocetDefinPrehliadok)
 
-                Case EnumDruhVTZ.Plynove
+                Case EnumDruhVTZ.Plynové
 
                     lVypocetDefinPrehliadok.ZariadeniePlynove = DirectCast(zariadenieVTZ, tVtzZariadeniePlynove)
 
                     DirectCast(zariadenieVTZ, tVtzZariadeniePlynove).DefiniciePrehliadok.Add(lVypocetDefinPrehliadok)
 
-                Case EnumDruhVTZ.Tlakove
+                Case EnumDruhVTZ.Tlakové
 
                     lVypocetDefinPrehliadok.ZariadenieTlakove = DirectCast(zariadenieVTZ, tVtzZariadenieTlakove)
 
@@ -645,13 +645,13 @@ Partial Public Class ImportExcelVTZ
 
                     DirectCast(zariadenieVTZ, tVtzPoziarnyUzaver).DefiniciePrehliadok.Add(lVypocetDefinPrehliadok)
 
-                Case EnumDruhVTZ.Zdvihacie
+                Case EnumDruhVTZ.Zdvíhacie
 
                     lVypocetDefinPrehliadok.ZariadenieZdvihacie = DirectCast(zariadenieVTZ, tVtzZariadenieZdvihacie)
 
                     DirectCast(zariadenieVTZ, tVtzZariadenieZdvihacie).DefiniciePrehliadok.Add(lVypocetDefinPrehliadok)
 
-                Case EnumDruhVTZ.Kalibracia
+                Case EnumDruhVTZ.Kalibrácia
 
                     lVypocetDefinPrehliadok.ZariadenieKalibracia = DirectCast(zariadenieVTZ, tVtzZariadenieKalibracia)
 

@@ -154,7 +154,7 @@ Inherits ImportExcel
                 If umiestnenieZariadenia Is Nothing Then
                     umiestnenieZariadenia = New tUmiestnenie(xpoSession)
                     umiestnenieZariadenia.Popis = umiestnenieVprostredi
-                    umiestnenieZariadenia.DruhVtz = EnumDruhVTZ.ElektrickeZariadenia
+                    umiestnenieZariadenia.DruhVtz = EnumDruhVTZ.Elektrické
                     umiestnenieZariadenia.Organizacia = organizacia
                     If organizacia.PostovaAdresa IsNot Nothing Then
                         umiestnenieZariadenia.Ulica = organizacia.PostovaAdresa.Ulica
@@ -250,7 +250,7 @@ Inherits ImportExcel
             zariadenie = xpoSession.FindObject(Of tVtzZariadenieElektricke)(CriteriaOperator.Parse("EvidencneCislo=?", evidencneCislo))
             If zariadenie Is Nothing Then
                 zariadenie = New tVtzZariadenieElektricke(xpoSession)
-                zariadenie.DruhVtz = EnumDruhVTZ.ElektrickeZariadenia
+                zariadenie.DruhVtz = EnumDruhVTZ.Elektrické
                 zariadenie.EvidencneCislo = evidencneCislo
             Else
                 Continue For
@@ -350,7 +350,7 @@ Inherits ImportExcel
             End If
             organizacia.Zariadenia.Add(zariadenie)
 
-            Dim definicieKrok = New XPCollectionSun(xpoSession, GetType(tCisDefiniciePrehliadky), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz = ?", EnumDruhVTZ.ElektrickeZariadenia, typZariadeniaElektricke, skupinaVtz))
+            Dim definicieKrok = New XPCollectionSun(xpoSession, GetType(tCisDefiniciePrehliadky), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz = ?", EnumDruhVTZ.Elektrické, typZariadeniaElektricke, skupinaVtz))
             If definicieKrok.Count > 0 Then
                 ' Distribution boards and technological devices use the distribution calculation.
                 ' Lightning conductors use the general one.

@@ -21,11 +21,11 @@ Partial Public Class ImportExcelVTZ
         Dim sXsdFile As String
         If Info.Yn("Importovať " & druhVtz.ToString & " zariadenia zo súboru:", openFileDialog.FileName) Then
             Select Case druhVtz
-                Case EnumDruhVTZ.PlynoveVTZ
+                Case EnumDruhVTZ.Plynové
                     sXsdFile = "ImportXLS/ZariadeniaPlynoveRENNOLOR/"
-                Case EnumDruhVTZ.TlakoveVTZ
+                Case EnumDruhVTZ.Tlakové
                     sXsdFile = "ImportXLS/ZariadeniaTlakoveRENNOLOR/"
-                Case EnumDruhVTZ.ZdvihacieVTZ
+                Case EnumDruhVTZ.Zdvíhacie
                     sXsdFile = "ImportXLS/ZariadeniaZdvihacieRENNOLOR/"
                 Case Else
                     sXsdFile = "ImportXLS/ZariadeniaPlynoveRENNOLOR/"
@@ -72,20 +72,20 @@ Partial Public Class ImportExcelVTZ
             Dim col_DruhPohonu As String = String.Empty
 
             Select Case druhVtz
-                Case EnumDruhVTZ.PlynoveVTZ
+                Case EnumDruhVTZ.Plynové
                     col_ComboDruhPlynu = GetNodeValue(xDoc, sStlpce, "DruhPlynu")
                     col_NajvyssiPracovnyTlak = GetNodeValue(xDoc, sStlpce, "NajvyssiPracovnyTlak")
                     col_PrietokPlynu = GetNodeValue(xDoc, sStlpce, "PrietokPlynu")
                     col_DlzkaPlynovodu = GetNodeValue(xDoc, sStlpce, "Dlzka")
                     col_VykonKW = GetNodeValue(xDoc, sStlpce, "Vykon")
                     col_ObsahChladiva = GetNodeValue(xDoc, sStlpce, "ObsahChladiva")
-                Case EnumDruhVTZ.TlakoveVTZ
+                Case EnumDruhVTZ.Tlakové
                     col_NajvyssiPracovnyTlak = GetNodeValue(xDoc, sStlpce, "NajvyssiPracovnyTlak")
                     col_SkusobnyTlak = GetNodeValue(xDoc, sStlpce, "SkusobnyTlak")
                     col_PracovnaTeplota = GetNodeValue(xDoc, sStlpce, "PracovnaTeplota")
                     col_VnutornyObjem = GetNodeValue(xDoc, sStlpce, "VnutornyObjem")
                     col_BezpecnostnePrislusenstvo = GetNodeValue(xDoc, sStlpce, "BezpecnostnePrislusenstvo")
-                Case EnumDruhVTZ.ZdvihacieVTZ
+                Case EnumDruhVTZ.Zdvíhacie
                     col_Nosnost = GetNodeValue(xDoc, sStlpce, "Nosnost")
                     col_Zdvih = GetNodeValue(xDoc, sStlpce, "Zdvih")
                     col_MenovitaRychlost = GetNodeValue(xDoc, sStlpce, "MenovitaRychlost")
@@ -180,13 +180,13 @@ Partial Public Class ImportExcelVTZ
                 ' affected.
                 If Not String.IsNullOrEmpty(evidencneCislo) AndAlso evidencneCislo = "EAN" Then
                     Select Case druhVtz
-                        Case EnumDruhVTZ.PlynoveVTZ
+                        Case EnumDruhVTZ.Plynové
                             ' Generated numbers get a different prefix per kind: "40" for gas,
                             ' "50" for pressure and "60" for lifting.
                             evidencneCislo = Fw.Data.DataSpolFun.DoplnEanOver(uow, "40", Nothing, {New Tuple(Of Type, String)(GetType(tZariadenie), "EvidencneCislo")})
-                        Case EnumDruhVTZ.TlakoveVTZ
+                        Case EnumDruhVTZ.Tlakové
                             evidencneCislo = Fw.Data.DataSpolFun.DoplnEanOver(uow, "50", Nothing, {New Tuple(Of Type, String)(GetType(tZariadenie), "EvidencneCislo")})
-                        Case EnumDruhVTZ.ZdvihacieVTZ
+                        Case EnumDruhVTZ.Zdvíhacie
                             evidencneCislo = Fw.Data.DataSpolFun.DoplnEanOver(uow, "60", Nothing, {New Tuple(Of Type, String)(GetType(tZariadenie), "EvidencneCislo")})
                         Case Else
                             evidencneCislo = Fw.Data.DataSpolFun.DoplnEanOver(uow, "40", Nothing, {New Tuple(Of Type, String)(GetType(tZariadenie), "EvidencneCislo")})
@@ -331,7 +331,7 @@ Partial Public Class ImportExcelVTZ
                 If String.IsNullOrEmpty(skupinaVTZ) Then
                     skupinaVTZ = "A/h"
                 Else
-                    If druhVtz = EnumDruhVTZ.ZdvihacieVTZ AndAlso skupinaVTZ = "B/a" Then
+                    If druhVtz = EnumDruhVTZ.Zdvíhacie AndAlso skupinaVTZ = "B/a" Then
                         skupinaVTZ = "B/a1"
                     End If
                 End If
@@ -340,20 +340,20 @@ Partial Public Class ImportExcelVTZ
                 skupina = uow.FindObject(Of tSkupinaVtz)(CriteriaOperator.Parse("DruhVtz=? AND SkupinaKod=?", druhVtz, skupinaVTZ))
 
                 Select Case druhVtz
-                    Case EnumDruhVTZ.PlynoveVTZ
+                    Case EnumDruhVTZ.Plynové
                         druhPlynu = GetCellValue(Sheet, riadok, col_ComboDruhPlynu)
                         najvyssiPracovnyTlak = GetCellValue(Sheet, riadok, col_NajvyssiPracovnyTlak)
                         prietokPlynu = GetCellValue(Sheet, riadok, col_PrietokPlynu)
                         dlzkaPlynovodu = GetCellValue(Sheet, riadok, col_DlzkaPlynovodu)
                         vykonKW = GetCellValue(Sheet, riadok, col_VykonKW)
                         obsahChladiva = GetCellValue(Sheet, riadok, col_ObsahChladiva)
-                    Case EnumDruhVTZ.TlakoveVTZ
+                    Case EnumDruhVTZ.Tlakové
                         najvyssiPracovnyTlak = GetCellValue(Sheet, riadok, col_NajvyssiPracovnyTlak)
                         skusobnyTlak = GetCellValue(Sheet, riadok, col_SkusobnyTlak)
                         pracovnaTeplota = GetCellValue(Sheet, riadok, col_PracovnaTeplota)
                         vnutornyObjem = GetCellValue(Sheet, riadok, col_VnutornyObjem)
                         bezpecnostnePrislusenstvo = GetCellValue(Sheet, riadok, col_BezpecnostnePrislusenstvo)
-                    Case EnumDruhVTZ.ZdvihacieVTZ
+                    Case EnumDruhVTZ.Zdvíhacie
                         nosnost = GetCellValue(Sheet, riadok, col_Nosnost)
                         zdvih = GetCellValue(Sheet, riadok, col_Zdvih)
                         menovitaRychlost = GetCellValue(Sheet, riadok, col_MenovitaRychlost)
@@ -367,7 +367,7 @@ Partial Public Class ImportExcelVTZ
                 ' The duplicate check uses the number already cut to the column size. Two longer
                 ' numbers that share that prefix count as the same device.
                 Select Case druhVtz
-                    Case EnumDruhVTZ.PlynoveVTZ
+                    Case EnumDruhVTZ.Plynové
                         plynove = uow.FindObject(Of tVtzZariadeniePlynove)(CriteriaOperator.Parse("EvidencneCislo=?", evidencneCislo))
                         If plynove Is Nothing Then
                             plynove = New tVtzZariadeniePlynove(uow)
@@ -380,7 +380,7 @@ Partial Public Class ImportExcelVTZ
                             Continue For
                         End If
                         zariadenie = plynove
-                    Case EnumDruhVTZ.TlakoveVTZ
+                    Case EnumDruhVTZ.Tlakové
                         tlakove = uow.FindObject(Of tVtzZariadenieTlakove)(CriteriaOperator.Parse("EvidencneCislo=?", evidencneCislo))
                         If tlakove Is Nothing Then
                             tlakove = New tVtzZariadenieTlakove(uow)
@@ -390,7 +390,7 @@ Partial Public Class ImportExcelVTZ
                             Continue For
                         End If
                         zariadenie = tlakove
-                    Case EnumDruhVTZ.ZdvihacieVTZ
+                    Case EnumDruhVTZ.Zdvíhacie
                         zdvihacie = uow.FindObject(Of tVtzZariadenieZdvihacie)(CriteriaOperator.Parse("EvidencneCislo=?", evidencneCislo))
                         If zdvihacie Is Nothing Then
                             zdvihacie = New tVtzZariadenieZdvihacie(uow)
@@ -440,7 +440,7 @@ Partial Public Class ImportExcelVTZ
                 If skupina IsNot Nothing Then zariadenie.Skupina = skupina
 
                 Select Case druhVtz
-                    Case EnumDruhVTZ.PlynoveVTZ
+                    Case EnumDruhVTZ.Plynové
                         plynove.UmiestnenieObjekt = umiestnenieObjekt
                         plynove.VyhovujePrevadzke = True
                         plynove.DruhPlynu = druhPlynu
@@ -452,7 +452,7 @@ Partial Public Class ImportExcelVTZ
                         If Not String.IsNullOrEmpty(dlzkaPlynovodu) Then plynove.DlzkaPlynovodu = CDec(dlzkaPlynovodu)
                         If Not String.IsNullOrEmpty(vykonKW) Then plynove.Vykon = CDec(vykonKW)
                         If Not String.IsNullOrEmpty(obsahChladiva) Then plynove.ObsahChladiva = CDec(obsahChladiva)
-                    Case EnumDruhVTZ.TlakoveVTZ
+                    Case EnumDruhVTZ.Tlakové
                         tlakove.UmiestnenieObjekt = umiestnenieObjekt
                         tlakove.VyhovujePrevadzke = True
                         If Not String.IsNullOrEmpty(najvyssiPracovnyTlak) Then
@@ -500,7 +500,7 @@ Partial Public Class ImportExcelVTZ
                             richPrislusenstvo.Text = bezpecnostnePrislusenstvo
                             tlakove.BezpecnostnePrislusenstvo = richPrislusenstvo.Rtf
                         End If
-                    Case EnumDruhVTZ.ZdvihacieVTZ
+                    Case EnumDruhVTZ.Zdvíhacie
                         zdvihacie.UmiestnenieObjekt = umiestnenieObjekt
                         zdvihacie.VyhovujePrevadzke = True
                         If Not String.IsNullOrEmpty(nosnost) Then
@@ -567,11 +567,11 @@ Partial Public Class ImportExcelVTZ
                 Dim Definicie As New XPCollectionSun(uow, GetType(tCisDefiniciePrehliadky), CriteriaOperator.Parse("DruhVtz = ? AND SkupinaVtz = ?", druhVtz, skupina))
                 If Definicie.Count > 0 Then
                     Select Case druhVtz
-                        Case EnumDruhVTZ.PlynoveVTZ
+                        Case EnumDruhVTZ.Plynové
                             VypocetDefiniciiPrehliadokVTZ(uow, Definicie, plynove, False)
-                        Case EnumDruhVTZ.TlakoveVTZ
+                        Case EnumDruhVTZ.Tlakové
                             VypocetDefiniciiPrehliadokVTZ(uow, Definicie, tlakove, False)
-                        Case EnumDruhVTZ.ZdvihacieVTZ
+                        Case EnumDruhVTZ.Zdvíhacie
                             VypocetDefiniciiPrehliadokVTZ(uow, Definicie, zdvihacie, False)
                     End Select
                 Else
@@ -579,11 +579,11 @@ Partial Public Class ImportExcelVTZ
                 End If
 
                 Select Case druhVtz
-                    Case EnumDruhVTZ.PlynoveVTZ
+                    Case EnumDruhVTZ.Plynové
                         plynove.Save()
-                    Case EnumDruhVTZ.TlakoveVTZ
+                    Case EnumDruhVTZ.Tlakové
                         tlakove.Save()
-                    Case EnumDruhVTZ.ZdvihacieVTZ
+                    Case EnumDruhVTZ.Zdvíhacie
                         zdvihacie.Save()
                 End Select
 

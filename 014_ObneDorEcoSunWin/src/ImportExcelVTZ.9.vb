@@ -59,13 +59,13 @@ Partial Public Class ImportExcelVTZ
 
         ' The cast relies on DruhVtz matching the runtime type of the device. A mismatch throws
         ' InvalidCastException. Any other category is left in the generic collection only.
-        If lAktualneZariadenie.DruhVtz = EnumDruhVTZ.Elektricke Then
+        If lAktualneZariadenie.DruhVtz = EnumDruhVTZ.Elektrické Then
             CType(lAktualneZariadenie, tVtzZariadenieElektricke).Prehliadky.Add(aNovaPrehliadka)
-        ElseIf lAktualneZariadenie.DruhVtz = EnumDruhVTZ.Zdvihacie Then
+        ElseIf lAktualneZariadenie.DruhVtz = EnumDruhVTZ.Zdvíhacie Then
             CType(lAktualneZariadenie, tVtzZariadenieZdvihacie).Prehliadky.Add(aNovaPrehliadka)
-        ElseIf lAktualneZariadenie.DruhVtz = EnumDruhVTZ.Tlakove Then
+        ElseIf lAktualneZariadenie.DruhVtz = EnumDruhVTZ.Tlakové Then
             CType(lAktualneZariadenie, tVtzZariadenieTlakove).Prehliadky.Add(aNovaPrehliadka)
-        ElseIf lAktualneZariadenie.DruhVtz = EnumDruhVTZ.Plynove Then
+        ElseIf lAktualneZariadenie.DruhVtz = EnumDruhVTZ.Plynové Then
             CType(lAktualneZariadenie, tVtzZariadeniePlynove).Prehliadky.Add(aNovaPrehliadka)
         End If
 
@@ -112,15 +112,15 @@ Partial Public Class ImportExcelVTZ
 
         ' If DruhUtz is none of these five values, the inspection is linked only through its
         ' Zariadenie property.
-        If lAktualneZariadenie.DruhUtz = EnumDruhUTZ.Dopravne Then
+        If lAktualneZariadenie.DruhUtz = EnumDruhUTZ.Dopravné Then
             CType(lAktualneZariadenie, tUtzZariadenieDopravne).Prehliadky.Add(aNovaPrehliadka)
-        ElseIf lAktualneZariadenie.DruhUtz = EnumDruhUTZ.Elektricke Then
+        ElseIf lAktualneZariadenie.DruhUtz = EnumDruhUTZ.Elektrické Then
             CType(lAktualneZariadenie, tUtzZariadenieElektricke).Prehliadky.Add(aNovaPrehliadka)
-        ElseIf lAktualneZariadenie.DruhUtz = EnumDruhUTZ.Zdvihacie Then
+        ElseIf lAktualneZariadenie.DruhUtz = EnumDruhUTZ.Zdvíhacie Then
             CType(lAktualneZariadenie, tUtzZariadenieZdvihacie).Prehliadky.Add(aNovaPrehliadka)
-        ElseIf lAktualneZariadenie.DruhUtz = EnumDruhUTZ.Tlakove Then
+        ElseIf lAktualneZariadenie.DruhUtz = EnumDruhUTZ.Tlakové Then
             CType(lAktualneZariadenie, tUtzZariadenieTlakove).Prehliadky.Add(aNovaPrehliadka)
-        ElseIf lAktualneZariadenie.DruhUtz = EnumDruhUTZ.Plynove Then
+        ElseIf lAktualneZariadenie.DruhUtz = EnumDruhUTZ.Plynové Then
             CType(lAktualneZariadenie, tUtzZariadeniePlynove).Prehliadky.Add(aNovaPrehliadka)
         End If
 

@@ -21,60 +21,60 @@ Partial Public Class ImportExcelVTZ : Inherits ImportExcel
         ' including the base fallback.
         Me.nTypExcelImportu = lTypExcelImportu
         Select Case lTypExcelImportu
-            Case Data.TypExcelImportu.PoziarnyUzaver
+            Case Data.TypExcelImportu.XlsImportPoziarnyUzaver
                 ImportXLSPoziarnyUzaver(OpenFileDialog)
-            Case Data.TypExcelImportu.ElektrickeVTZ
+            Case Data.TypExcelImportu.XlsImportZariadeniaElektricke
                 ImportXlsZariadeniaElektricke(OpenFileDialog)
-            Case Data.TypExcelImportu.PlynoveCisternyVTZ
+            Case Data.TypExcelImportu.XlsImportZariadeniaPlynove
                 ' Gas, pressure and lifting equipment share one importer, and the kind
                 ' argument is the only thing that tells them apart. The RENNOLOR and UTZ groups
                 ' below follow the same pattern.
-                ImportXlsPlynTlakZdvih(OpenFileDialog, Data.EnumDruhVTZ.Plynove)
-            Case Data.TypExcelImportu.TlakoveNadobyVTZ
-                ImportXlsPlynTlakZdvih(OpenFileDialog, Data.EnumDruhVTZ.Tlakove)
-            Case Data.TypExcelImportu.ZdvihaciaTechnikaVTZ
-                ImportXlsPlynTlakZdvih(OpenFileDialog, Data.EnumDruhVTZ.Zdvihacie)
-            Case Data.TypExcelImportu.NezaradeneVTZ
+                ImportXlsPlynTlakZdvih(OpenFileDialog, Data.EnumDruhVTZ.Plynové)
+            Case Data.TypExcelImportu.XlsImportZariadeniaTlakove
+                ImportXlsPlynTlakZdvih(OpenFileDialog, Data.EnumDruhVTZ.Tlakové)
+            Case Data.TypExcelImportu.XlsImportZariadeniaZdvihacie
+                ImportXlsPlynTlakZdvih(OpenFileDialog, Data.EnumDruhVTZ.Zdvíhacie)
+            Case Data.TypExcelImportu.XlsImportZariadeniaNezaradene
                 ImportXlsZariadeniaNezaradene(OpenFileDialog)
-            Case Data.TypExcelImportu.ParovePotrubieVTZ
+            Case Data.TypExcelImportu.XlsImportPHP
                 ImportXlsPHP(OpenFileDialog)
-            Case Data.TypExcelImportu.KalibraciaMeradiel
+            Case Data.TypExcelImportu.XlsImportKalibracia
                 ImportXlsKalibracia(OpenFileDialog)
-            Case Data.TypExcelImportu.SkoleneOsobyNUC
+            Case Data.TypExcelImportu.XlsImportSkoleneOsoby
                 ImportXlsSkoleneOsoby(OpenFileDialog)
-            Case Data.TypExcelImportu.SkoleneOsobyPRODCEN
+            Case Data.TypExcelImportu.XlsImportSkoleneOsobyZALVIZO
                 ImportXlsSkoleneOsobyPRODCEN(OpenFileDialog)
-            Case Data.TypExcelImportu.ElektrickeRENNOLOR
+            Case Data.TypExcelImportu.XlsImportElektrickeRENNOLOR
                 ImportXlsElektrickeRENNOLOR(OpenFileDialog)
-            Case Data.TypExcelImportu.PlynoveCisternyRENNOLOR
-                ImportXlsPlynTlakZdvihRENNOLOR(OpenFileDialog, Data.EnumDruhVTZ.Plynove)
-            Case Data.TypExcelImportu.TlakoveNadobyRENNOLOR
-                ImportXlsPlynTlakZdvihRENNOLOR(OpenFileDialog, Data.EnumDruhVTZ.Tlakove)
-            Case Data.TypExcelImportu.ZdvihaciaTechnikaRENNOLOR
-                ImportXlsPlynTlakZdvihRENNOLOR(OpenFileDialog, Data.EnumDruhVTZ.Zdvihacie)
-            Case Data.TypExcelImportu.PrehliadkyRENNOLOR
+            Case Data.TypExcelImportu.XlsImportPlynoveRENNOLOR
+                ImportXlsPlynTlakZdvihRENNOLOR(OpenFileDialog, Data.EnumDruhVTZ.Plynové)
+            Case Data.TypExcelImportu.XlsImportTlakoveRENNOLOR
+                ImportXlsPlynTlakZdvihRENNOLOR(OpenFileDialog, Data.EnumDruhVTZ.Tlakové)
+            Case Data.TypExcelImportu.XlsImportZdvihacieRENNOLOR
+                ImportXlsPlynTlakZdvihRENNOLOR(OpenFileDialog, Data.EnumDruhVTZ.Zdvíhacie)
+            Case Data.TypExcelImportu.XlsImportPrehliadkyRENNOLOR
                 ImportXlsPrehliadkyRENNOLOR(OpenFileDialog)
-            Case Data.TypExcelImportu.PrehliadkyVTZ
+            Case Data.TypExcelImportu.XlsImportPrehliadka
                 ImportXlsPrehliadka(OpenFileDialog)
-            Case Data.TypExcelImportu.ElektrockeUTZ
-                ImportXlsZariadeniaUTZ(OpenFileDialog, Data.EnumDruhUTZ.ElektrockeUTZ)
-            Case Data.TypExcelImportu.PlynoveUTZ
-                ImportXlsZariadeniaUTZ(OpenFileDialog, Data.EnumDruhUTZ.PlynoveUTZ)
-            Case Data.TypExcelImportu.TlakoveUTZ
-                ImportXlsZariadeniaUTZ(OpenFileDialog, Data.EnumDruhUTZ.TlakoveUTZ)
-            Case Data.TypExcelImportu.ZdvihaciaUTZ
-                ImportXlsZariadeniaUTZ(OpenFileDialog, Data.EnumDruhUTZ.ZdvihaciaUTZ)
+            Case Data.TypExcelImportu.XlsImportElektrickeUTZ
+                ImportXlsZariadeniaUTZ(OpenFileDialog, Data.EnumDruhUTZ.Elektrické)
+            Case Data.TypExcelImportu.XlsImportPlynoveUTZ
+                ImportXlsZariadeniaUTZ(OpenFileDialog, Data.EnumDruhUTZ.Plynové)
+            Case Data.TypExcelImportu.XlsImportTlakoveUTZ
+                ImportXlsZariadeniaUTZ(OpenFileDialog, Data.EnumDruhUTZ.Tlakové)
+            Case Data.TypExcelImportu.XlsImportZdvihacieUTZ
+                ImportXlsZariadeniaUTZ(OpenFileDialog, Data.EnumDruhUTZ.Zdvíhacie)
             Case Data.TypExcelImportu.NezaradeneUTZ
                 ImportXlsZariadeniaUTZ(OpenFileDialog, Data.EnumDruhUTZ.NezaradeneUTZ)
-            Case Data.TypExcelImportu.PrehliadkyUTZ
+            Case Data.TypExcelImportu.XlsImportPrehliadkyUTZ
                 ImportXlsPrehliadkyUTZ(OpenFileDialog)
-            Case Data.TypExcelImportu.PrilohyPrehliadokVTZ
+            Case Data.TypExcelImportu.XlsImportPrilohyPrehliadokVTZ
                 ImportXlsPrilohyPrehliadokVTZ(OpenFileDialog)
-            Case Data.TypExcelImportu.DefiniciePrehliadokElektrickeVTZ
+            Case Data.TypExcelImportu.XlsImportDefiniciePrehliadokVTZ
                 ImportXlsDefiniciePrehliadokElektrickeVTZ(OpenFileDialog)
-            Case Data.TypExcelImportu.HospodarskeStrediska
+            Case Data.TypExcelImportu.XlsImportHS
                 ImportXlsHospodarskeStrediska(OpenFileDialog)
-            Case Data.TypExcelImportu.TypZariadeniaVyhradeneVTZ
+            Case Data.TypExcelImportu.XlsImportTypZariadeniaVTZ
                 ImportXlsTypZariadeniaVTZ(OpenFileDialog)
             ' Any type not listed here falls back to the base importer. Only that fallback
             ' receives sposobImportu; the importers above ignore it.
@@ -95,25 +95,25 @@ Partial Public Class ImportExcelVTZ : Inherits ImportExcel
         ' matter.
         Select Case in_AktualneZariadenie.GetType()
             Case GetType(Data.tVtzZariadenieDraha)
-                GetDruhVTZ = Data.EnumDruhVTZ.Draha
+                GetDruhVTZ = Data.EnumDruhVTZ.Dráha
             Case GetType(Data.tVtzZariadenieElektricke)
-                GetDruhVTZ = Data.EnumDruhVTZ.Elektricke
+                GetDruhVTZ = Data.EnumDruhVTZ.Elektrické
             Case GetType(Data.tVtzZariadenieHydrant)
                 GetDruhVTZ = Data.EnumDruhVTZ.Hydrant
             Case GetType(Data.tVtzZariadenieKalibracia)
-                GetDruhVTZ = Data.EnumDruhVTZ.Kalibracia
+                GetDruhVTZ = Data.EnumDruhVTZ.Kalibrácia
             Case GetType(Data.tVtzZariadenieNezaradene)
-                GetDruhVTZ = Data.EnumDruhVTZ.Nezaradene
+                GetDruhVTZ = Data.EnumDruhVTZ.Nezaradené
             Case GetType(Data.tVtzZariadeniePHP)
                 GetDruhVTZ = Data.EnumDruhVTZ.PHP
             Case GetType(Data.tVtzZariadeniePlynove)
-                GetDruhVTZ = Data.EnumDruhVTZ.Plynove
+                GetDruhVTZ = Data.EnumDruhVTZ.Plynové
             Case GetType(Data.tVtzZariadenieTlakove)
-                GetDruhVTZ = Data.EnumDruhVTZ.Tlakove
+                GetDruhVTZ = Data.EnumDruhVTZ.Tlakové
             Case GetType(Data.tVtzZariadenieZdvihacie)
-                GetDruhVTZ = Data.EnumDruhVTZ.Zdvihacie
+                GetDruhVTZ = Data.EnumDruhVTZ.Zdvíhacie
             Case GetType(Data.tVtzPoziarnyUzaver)
-                GetDruhVTZ = Data.EnumDruhVTZ.PoziarnyUzaver
+                GetDruhVTZ = Data.EnumDruhVTZ.Uzavery
         End Select
     End Function
 

@@ -174,7 +174,7 @@ Partial Public Class ImportExcelVTZ
             If UOW.AplikaciaDataEcoSun.SpolocneAppDataEcoSun.OUSA Then
                 SkupinaVTZObjekt = Nothing
             Else
-                SkupinaVTZObjekt = GetSkupinaVTZByKod(EcoSun.Data.EnumDruhVTZ.Kalibracia, NazovSkupinyVTZ, skupinaVTZ, CInt(doba), UOW, True)
+                SkupinaVTZObjekt = GetSkupinaVTZByKod(EcoSun.Data.EnumDruhVTZ.Kalibrácia, NazovSkupinyVTZ, skupinaVTZ, CInt(doba), UOW, True)
             End If
 
             Dim Parameter1 As String = GetCellValue(sheet, i, StlpecPrvyParameter)
@@ -591,10 +591,10 @@ Partial Public Class ImportExcelVTZ
                 DruhMerania = DruhMerania.Trim()
                 ' Measurement types are matched, and created, only within the Kalibracia kind, so
                 ' a type with the same name under another kind is not reused.
-                DruhMeraniaV = UOW.FindObject(Of EcoSun.Data.tDruhMerania)(CriteriaOperator.Parse($"{NameOf(EcoSun.Data.tDruhMerania.DruhVtz)}=? And {NameOf(EcoSun.Data.tDruhMerania.Nazov)}=?", EcoSun.Data.EnumDruhVTZ.Kalibracia, DruhMerania))
+                DruhMeraniaV = UOW.FindObject(Of EcoSun.Data.tDruhMerania)(CriteriaOperator.Parse($"{NameOf(EcoSun.Data.tDruhMerania.DruhVtz)}=? And {NameOf(EcoSun.Data.tDruhMerania.Nazov)}=?", EcoSun.Data.EnumDruhVTZ.Kalibrácia, DruhMerania))
                 If DruhMeraniaV Is Nothing Then
                     DruhMeraniaV = New EcoSun.Data.tDruhMerania(UOW) With {
-                .DruhVtz = EcoSun.Data.EnumDruhVTZ.Kalibracia,
+                .DruhVtz = EcoSun.Data.EnumDruhVTZ.Kalibrácia,
                 .Nazov = Left(DruhMerania, oAplikaciaData.GetMaxPropertySize(GetType(EcoSun.Data.tDruhMerania), NameOf(EcoSun.Data.tDruhMerania.Nazov), False))
             }
                 End If
@@ -632,7 +632,7 @@ Partial Public Class ImportExcelVTZ
             Dim VTZ_Zariadenie = UOW.FindObject(Of EcoSun.Data.tVtzZariadenieKalibracia)(CriteriaOperator.Parse($"{NameOf(EcoSun.Data.tVtzZariadenieKalibracia.Nazov)} = ? And {NameOf(EcoSun.Data.tVtzZariadenieKalibracia.EvidencneCislo)} = ?", Nazov, EvCislo))
 
             If VTZ_Zariadenie Is Nothing Then
-                VTZ_Zariadenie = New EcoSun.Data.tVtzZariadenieKalibracia(UOW) With {.DruhVtz = EcoSun.Data.EnumDruhVTZ.Kalibracia, .EvidencneCislo = EvCislo, .Nazov = Nazov}
+                VTZ_Zariadenie = New EcoSun.Data.tVtzZariadenieKalibracia(UOW) With {.DruhVtz = EcoSun.Data.EnumDruhVTZ.Kalibrácia, .EvidencneCislo = EvCislo, .Nazov = Nazov}
             Else
                 ' A device matched on Nazov and EvidencneCislo is left untouched and the row is
                 ' skipped, unless OUSA is set. Re-running the same sheet therefore neither
@@ -720,7 +720,7 @@ Partial Public Class ImportExcelVTZ
 
             ' Inspection schedules are computed only when definitions exist for the Kalibracia
             ' kind and this group. Otherwise no definition-based inspections are added here.
-            Dim PrehliadkaDefinicie = New ObneDor.Fw.Data.XPCollectionSun(UOW, GetType(EcoSun.Data.tCisDefiniciePrehliadky), CriteriaOperator.Parse($"{NameOf(EcoSun.Data.tCisDefiniciePrehliadky.DruhVtz)} = ? AND {NameOf(EcoSun.Data.tCisDefiniciePrehliadky.SkupinaVtz)} = ?", EcoSun.Data.EnumDruhVTZ.Kalibracia, SkupinaVTZObjekt))
+            Dim PrehliadkaDefinicie = New ObneDor.Fw.Data.XPCollectionSun(UOW, GetType(EcoSun.Data.tCisDefiniciePrehliadky), CriteriaOperator.Parse($"{NameOf(EcoSun.Data.tCisDefiniciePrehliadky.DruhVtz)} = ? AND {NameOf(EcoSun.Data.tCisDefiniciePrehliadky.SkupinaVtz)} = ?", EcoSun.Data.EnumDruhVTZ.Kalibrácia, SkupinaVTZObjekt))
             If PrehliadkaDefinicie.Count > 0 Then
                 VypocetDefiniciiPrehliadokVTZ(UOW, PrehliadkaDefinicie, VTZ_Zariadenie, True)
             End If

@@ -16,17 +16,17 @@ Public Class ImportXLSObjectCRM
         ' The base list is filled first, so the CRM import types are appended after the shared
         ' ones.
         MyBase.NaplnZoznamImportov()
-        PridajNovyTypImportu("Organizácie", "ORGANIZACIE", TypExcelImportu.Organizacie)
-        PridajNovyTypImportu("Prevádzky", "PREVADZKY", TypExcelImportu.Prevadzky)
-        PridajNovyTypImportu("Osoby", "OSOBY", TypExcelImportu.Osoby)
-        PridajNovyTypImportu("Zariadenia", "ZARIADENIA", TypExcelImportu.Zariadenia)
-        PridajNovyTypImportu("Počítadlá", "POCITADLA", TypExcelImportu.Pocitadla)
-        PridajNovyTypImportu("Prípady", "PRIPADY", TypExcelImportu.Pripady)
-        PridajNovyTypImportu("Výkaz prác", "PRACA", TypExcelImportu.Praca)
-        PridajNovyTypImportu("Používatelia", "UZIVATELIA", TypExcelImportu.Uzivatelia)
+        PridajNovyTypImportu("Organizácie", "ORGANIZACIE", TypExcelImportu.XlsImportOrganizacie)
+        PridajNovyTypImportu("Prevádzky", "PREVADZKY", TypExcelImportu.XlsImportPrevadzky)
+        PridajNovyTypImportu("Osoby", "OSOBY", TypExcelImportu.XlsImportOsoby)
+        PridajNovyTypImportu("Zariadenia", "ZARIADENIA", TypExcelImportu.XlsImportZariadenia)
+        PridajNovyTypImportu("Počítadlá", "POCITADLA", TypExcelImportu.XlsImportProPocitadla)
+        PridajNovyTypImportu("Prípady", "PRIPADY", TypExcelImportu.XlsImportPripady)
+        PridajNovyTypImportu("Výkaz prác", "PRACA", TypExcelImportu.XlsImportPraca)
+        PridajNovyTypImportu("Používatelia", "UZIVATELIA", TypExcelImportu.XlsImportUzivatelia)
         PridajNovyTypImportu("Typizácia školení", "TYPIZACIASKOLENI", TypExcelImportu.TypizaciaSkoleni)
-        PridajNovyTypImportu("Hospodárske strediská", "HospodarskeStredisko", TypExcelImportu.HospodarskeStredisko)
-        PridajNovyTypImportu("Odbyt po mesiacoch", "OdbytPoMesiacoch", TypExcelImportu.OdbytPoMesiacoch)
+        PridajNovyTypImportu("Hospodárske strediská", "HospodarskeStredisko", TypExcelImportu.XlsImportHS)
+        PridajNovyTypImportu("Odbyt po mesiacoch", "OdbytPoMesiacoch", TypExcelImportu.XlsImportOdbytuPoMesiacoch)
     End Sub
 
     ''' <summary>

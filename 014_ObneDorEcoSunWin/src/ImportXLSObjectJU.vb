@@ -19,17 +19,17 @@ Public Class ImportXLSObjectJU
     ''' </summary>
     Public Overrides Sub NaplnZoznamImportov()
         If objekt Is Nothing Then
-            Call PridajNovyTypImportu("Saldo dokladov", "SALDODOKLADOV", Data.TypExcelImportu.SaldoDokladovJU)
-            Call PridajNovyTypImportu(My.Resources.Pro_ImportXLSObjectJU_Pouzivatelia, "UZIVATELIA", Data.TypExcelImportu.UZIVATELIA)
-            Call PridajNovyTypImportu(My.Resources.Organizácie, "ORGANIZACIE", Data.TypExcelImportu.Organizacie)
-            Call PridajNovyTypImportu(My.Resources.Pro_ImportExcelJu_OdpisovanyMajetok, "PUMAJETOKODPISOVANY", Data.TypExcelImportu.PUMAJETOKODPISOVANY)
-            Call PridajNovyTypImportu(My.Resources.Pro_ImportXLSObjectJU_OdpisovanyMajetokPohyby, "PUMAJETOKODPISOVANYPOHYBY", Data.TypExcelImportu.PUMAJETOKODPISOVANYPOHYBY)
-            Call PridajNovyTypImportu(My.Resources.Pro_ImportExcelJu_OstatnyMajetok, "PUMAJETOKOSTATNY", Data.TypExcelImportu.PUMAJETOKOSTATNY)
+            Call PridajNovyTypImportu("Saldo dokladov", "SALDODOKLADOV", Data.TypExcelImportu.XlsImportSaldoDokladov)
+            Call PridajNovyTypImportu(My.Resources.Pro_ImportXLSObjectJU_Pouzivatelia, "UZIVATELIA", Data.TypExcelImportu.XlsImportUzivatelia)
+            Call PridajNovyTypImportu(My.Resources.Organizácie, "ORGANIZACIE", Data.TypExcelImportu.XlsImportOrganizacie)
+            Call PridajNovyTypImportu(My.Resources.Pro_ImportExcelJu_OdpisovanyMajetok, "PUMAJETOKODPISOVANY", Data.TypExcelImportu.XlsImportPuMajetokOdpisovany)
+            Call PridajNovyTypImportu(My.Resources.Pro_ImportXLSObjectJU_OdpisovanyMajetokPohyby, "PUMAJETOKODPISOVANYPOHYBY", Data.TypExcelImportu.XlsImportPuMajetokOdpisovanyPohyby)
+            Call PridajNovyTypImportu(My.Resources.Pro_ImportExcelJu_OstatnyMajetok, "PUMAJETOKOSTATNY", Data.TypExcelImportu.XlsImportPuMajetokOstatny)
 
 
         Else  'To le ak je tam nejaká väzba
             If TypeOf objekt Is Data.tPenaznyDennikDoklad Then
-                Call PridajNovyTypImportu(My.Resources.Pro_ImportXLSObjectJU_PolozkyDokladuPD, "PDDOKLADPOL", Data.TypExcelImportu.PDDOKLADPOL)
+                Call PridajNovyTypImportu(My.Resources.Pro_ImportXLSObjectJU_PolozkyDokladuPD, "PDDOKLADPOL", Data.TypExcelImportu.XlsImportPenaznyDennikPol)
             End If
         End If
 

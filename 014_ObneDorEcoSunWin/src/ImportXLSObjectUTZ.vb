@@ -16,18 +16,18 @@ Public Class ImportXLSObjectUTZ
     Public Overrides Sub NaplnZoznamImportov()
         MyBase.NaplnZoznamImportov()
 
-        PridajNovyTypImportu("Organizácie", "ORGANIZACIE", TypExcelImportu.Organizacie)
-        PridajNovyTypImportu("Prevádzky", "PREVADZKY", TypExcelImportu.Prevadzky)
-        PridajNovyTypImportu("Používatelia", "UZIVATELIA", TypExcelImportu.Uzivatelia)
-        PridajNovyTypImportu("Zariadenia", "ZARIADENIA", TypExcelImportu.Zariadenia)
-        PridajNovyTypImportu("DOPRAVNÉ zariadenia UTZ", "ZARIADENIADOPRAVNEUTZ", TypExcelImportu.ZariadeniaDopravneUTZ)
-        PridajNovyTypImportu("ELEKTRICKÉ zariadenia UTZ", "ZARIADENIAELEKTRICKEUTZ", TypExcelImportu.ZariadeniaElektrickeUTZ)
+        PridajNovyTypImportu("Organizácie", "ORGANIZACIE", TypExcelImportu.XlsImportOrganizacie)
+        PridajNovyTypImportu("Prevádzky", "PREVADZKY", TypExcelImportu.XlsImportPrevadzky)
+        PridajNovyTypImportu("Používatelia", "UZIVATELIA", TypExcelImportu.XlsImportUzivatelia)
+        PridajNovyTypImportu("Zariadenia", "ZARIADENIA", TypExcelImportu.XlsImportZariadenia)
+        PridajNovyTypImportu("DOPRAVNÉ zariadenia UTZ", "ZARIADENIADOPRAVNEUTZ", TypExcelImportu.XlsImportDopravneUTZ)
+        PridajNovyTypImportu("ELEKTRICKÉ zariadenia UTZ", "ZARIADENIAELEKTRICKEUTZ", TypExcelImportu.XlsImportElektrickeUTZ)
         ' This entry and the next three use the same key strings as the RENNOLOR entries in the VTZ
         ' list, but paired with UTZ enum values.
-        PridajNovyTypImportu("PLYNOVÉ zariadenia UTZ", "ZARIADENIAPLYNOVEKIA", TypExcelImportu.ZariadeniaPlynoveUTZ)
-        PridajNovyTypImportu("TLAKOVÉ zariadenia UTZ", "ZARIADENIATLAKOVEKIA", TypExcelImportu.ZariadeniaTlakoveUTZ)
-        PridajNovyTypImportu("ZDVÍHACIE zariadenia UTZ", "ZARIADENIAZDVIHACIEKIA", TypExcelImportu.ZariadeniaZdvihacieUTZ)
-        PridajNovyTypImportu("Prehliadky UTZ", "PREHLIADKYKIA", TypExcelImportu.PrehliadkyUTZ)
+        PridajNovyTypImportu("PLYNOVÉ zariadenia UTZ", "ZARIADENIAPLYNOVEKIA", TypExcelImportu.XlsImportPlynoveUTZ)
+        PridajNovyTypImportu("TLAKOVÉ zariadenia UTZ", "ZARIADENIATLAKOVEKIA", TypExcelImportu.XlsImportTlakoveUTZ)
+        PridajNovyTypImportu("ZDVÍHACIE zariadenia UTZ", "ZARIADENIAZDVIHACIEKIA", TypExcelImportu.XlsImportZdvihacieUTZ)
+        PridajNovyTypImportu("Prehliadky UTZ", "PREHLIADKYKIA", TypExcelImportu.XlsImportPrehliadkyUTZ)
     End Sub
 
     ''' <summary>

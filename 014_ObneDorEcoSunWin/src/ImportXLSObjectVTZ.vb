@@ -28,7 +28,7 @@ Public Class ImportXLSObjectVTZ
             Case "DruhZariadenia"
                 ' The category list is offered only for the RENNOLOR inspection import and the
                 ' inspection attachment import.
-                If lTypExcelImportu = TypExcelImportu.PrehliadkyRENNOLOR Or lTypExcelImportu = TypExcelImportu.PrilohypreHliadokVTZ Then
+                If lTypExcelImportu = TypExcelImportu.XlsImportPrehliadkyRENNOLOR Or lTypExcelImportu = TypExcelImportu.XlsImportPrilohyPrehliadokVTZ Then
                     zoznamcombo = New List(Of DialogZadajCombo.ZadajComboPolozka)
                     zoznamcombo.Add(New DialogZadajCombo.ZadajComboPolozka("Elektrické"))
                     zoznamcombo.Add(New DialogZadajCombo.ZadajComboPolozka("Plynové"))
@@ -38,7 +38,7 @@ Public Class ImportXLSObjectVTZ
             Case "TypZariadeniaElektricke"
                 ' The electrical subtypes are offered only for the two electrical equipment
                 ' imports, plain and RENNOLOR.
-                If lTypExcelImportu = TypExcelImportu.ZariadeniaElektricke Or lTypExcelImportu = TypExcelImportu.ZariadeniaElektrickeRENNOLOR Then
+                If lTypExcelImportu = TypExcelImportu.XlsImportZariadeniaElektricke Or lTypExcelImportu = TypExcelImportu.XlsImportElektrickeRENNOLOR Then
                     zoznamcombo = New List(Of DialogZadajCombo.ZadajComboPolozka)
                     zoznamcombo.Add(New DialogZadajCombo.ZadajComboPolozka("Elektrický rozvod"))
                     zoznamcombo.Add(New DialogZadajCombo.ZadajComboPolozka("Bleskozvod"))
@@ -61,29 +61,29 @@ Public Class ImportXLSObjectVTZ
     Public Overrides Sub NaplnZoznamImportov()
         MyBase.NaplnZoznamImportov()
 
-        PridajNovyTypImportu("Organizácie", "ORGANIZACIE", TypExcelImportu.Organizacie)
-        PridajNovyTypImportu("Prevádzky", "PREVADZKY", TypExcelImportu.Prevadzky)
-        PridajNovyTypImportu("Osoby", "OSOBY", TypExcelImportu.Osoby)
-        PridajNovyTypImportu("Užívatelia", "UZIVATELIA", TypExcelImportu.Uzivatelia)
-        PridajNovyTypImportu("Zariadenia", "ZARIADENIA", TypExcelImportu.Zariadenia)
-        PridajNovyTypImportu("ELEKTRICKÉ zariadenia", "ZARIADENIAELEKTRICKE", TypExcelImportu.ZariadeniaElektricke)
-        PridajNovyTypImportu("PLYNOVÉ zariadenia", "ZARIADENIAPLYNOVE", TypExcelImportu.ZariadeniaPlynove)
-        PridajNovyTypImportu("TLAKOVÉ zariadenia", "ZARIADENIATLAKOVE", TypExcelImportu.ZariadeniaTlakove)
-        PridajNovyTypImportu("ZDVÍHACIE zariadenia", "ZARIADENIAZDVIHACIE", TypExcelImportu.ZariadeniaZdvihacie)
-        PridajNovyTypImportu("NEZARADENÉ zariadenia", "ZARIADENIANEZARADENE", TypExcelImportu.ZariadeniaNezaradene)
-        PridajNovyTypImportu("PHP", "ZARIADENIAPHP", TypExcelImportu.ZariadeniaPHP)
-        PridajNovyTypImportu("Kalibrácia", "ZARIADENIAKALIBRACIA", TypExcelImportu.ZariadeniaKalibracia)
-        PridajNovyTypImportu("Požiarne uzávery", "POZIARNEUZAVERY", TypExcelImportu.ZariadeniazPozarnymiUzavermi)
-        PridajNovyTypImportu("Školené osoby", "SKOLENEOSOBY", TypExcelImportu.OsobySkolene)
-        PridajNovyTypImportu("Elektrické zariadenia RENNOLOR", "ZARIADENIAELEKTRICKEKIA", TypExcelImportu.ZariadeniaElektrickeRENNOLOR)
-        PridajNovyTypImportu("Plynové zariadenia RENNOLOR", "ZARIADENIAPLYNOVEKIA", TypExcelImportu.ZariadeniaPlynoveRENNOLOR)
-        PridajNovyTypImportu("Zdvíhacie zariadenia RENNOLOR", "ZARIADENIAZDVIHACIEKIA", TypExcelImportu.ZariadeniaZdvihacieRENNOLOR)
-        PridajNovyTypImportu("Prehliadky RENNOLOR", "PREHLIADKYKIA", TypExcelImportu.PrehliadkyRENNOLOR)
-        PridajNovyTypImportu("Prílohy prehliadok", "PRILOHYPREHLIADOKVTZ", TypExcelImportu.PrilohypreHliadokVTZ)
-        PridajNovyTypImportu("Definície prehliadok - Elektrické", "DEFINICIEPREHLIADOKELEKTRICKEVTZ", TypExcelImportu.DefinicieprehliadokElektrickeVTZ)
-        PridajNovyTypImportu("Hospodarske strediská", "HospodarskeStredisko", TypExcelImportu.HospodarskeStrediskoVTZ)
-        PridajNovyTypImportu("Typ zariadenia", "TypZariadeniaVTZ", TypExcelImportu.TypZariadeniaVTZ)
-        PridajNovyTypImportu("Prehliadky zariadení", "Prehliadka", TypExcelImportu.PrehliadkyVTZ)
+        PridajNovyTypImportu("Organizácie", "ORGANIZACIE", TypExcelImportu.XlsImportOrganizacie)
+        PridajNovyTypImportu("Prevádzky", "PREVADZKY", TypExcelImportu.XlsImportPrevadzky)
+        PridajNovyTypImportu("Osoby", "OSOBY", TypExcelImportu.XlsImportOsoby)
+        PridajNovyTypImportu("Užívatelia", "UZIVATELIA", TypExcelImportu.XlsImportUzivatelia)
+        PridajNovyTypImportu("Zariadenia", "ZARIADENIA", TypExcelImportu.XlsImportZariadenia)
+        PridajNovyTypImportu("ELEKTRICKÉ zariadenia", "ZARIADENIAELEKTRICKE", TypExcelImportu.XlsImportZariadeniaElektricke)
+        PridajNovyTypImportu("PLYNOVÉ zariadenia", "ZARIADENIAPLYNOVE", TypExcelImportu.XlsImportZariadeniaPlynove)
+        PridajNovyTypImportu("TLAKOVÉ zariadenia", "ZARIADENIATLAKOVE", TypExcelImportu.XlsImportZariadeniaTlakove)
+        PridajNovyTypImportu("ZDVÍHACIE zariadenia", "ZARIADENIAZDVIHACIE", TypExcelImportu.XlsImportZariadeniaZdvihacie)
+        PridajNovyTypImportu("NEZARADENÉ zariadenia", "ZARIADENIANEZARADENE", TypExcelImportu.XlsImportZariadeniaNezaradene)
+        PridajNovyTypImportu("PHP", "ZARIADENIAPHP", TypExcelImportu.XlsImportPHP)
+        PridajNovyTypImportu("Kalibrácia", "ZARIADENIAKALIBRACIA", TypExcelImportu.XlsImportKalibracia)
+        PridajNovyTypImportu("Požiarne uzávery", "POZIARNEUZAVERY", TypExcelImportu.XlsImportPoziarnyUzaver)
+        PridajNovyTypImportu("Školené osoby", "SKOLENEOSOBY", TypExcelImportu.XlsImportSkoleneOsoby)
+        PridajNovyTypImportu("Elektrické zariadenia RENNOLOR", "ZARIADENIAELEKTRICKEKIA", TypExcelImportu.XlsImportElektrickeRENNOLOR)
+        PridajNovyTypImportu("Plynové zariadenia RENNOLOR", "ZARIADENIAPLYNOVEKIA", TypExcelImportu.XlsImportPlynoveRENNOLOR)
+        PridajNovyTypImportu("Zdvíhacie zariadenia RENNOLOR", "ZARIADENIAZDVIHACIEKIA", TypExcelImportu.XlsImportZdvihacieRENNOLOR)
+        PridajNovyTypImportu("Prehliadky RENNOLOR", "PREHLIADKYKIA", TypExcelImportu.XlsImportPrehliadkyRENNOLOR)
+        PridajNovyTypImportu("Prílohy prehliadok", "PRILOHYPREHLIADOKVTZ", TypExcelImportu.XlsImportPrilohyPrehliadokVTZ)
+        PridajNovyTypImportu("Definície prehliadok - Elektrické", "DEFINICIEPREHLIADOKELEKTRICKEVTZ", TypExcelImportu.XlsImportDefiniciePrehliadokVTZ)
+        PridajNovyTypImportu("Hospodarske strediská", "HospodarskeStredisko", TypExcelImportu.XlsImportHS)
+        PridajNovyTypImportu("Typ zariadenia", "TypZariadeniaVTZ", TypExcelImportu.XlsImportTypZariadeniaVTZ)
+        PridajNovyTypImportu("Prehliadky zariadení", "Prehliadka", TypExcelImportu.XlsImportPrehliadka)
 
 
     End Sub

@@ -890,7 +890,7 @@ Public Class SpustacieParametreEcoSun
             SpravaDP.PovolitBezHesla = PovolitBezHesla
             .AutoDatabaseStart.NevytvaraDatabazuAkNieJe = 1
             If SpravaDP.AutoStart(True, "", "", Not bezDialogov) = True Then
-                AppWin.SpolocneAppBase.Zastupovanie = SpravaDP.JeZastupovanie
+                AppWin.AplikaciaData.SpolocneAppBase.Zastupovanie = SpravaDP.JeZastupovanie
 
                 Dim ZadaneDatoveProstredie As String = SpravaDP.PrihlasenyUzivatelHeslo
                 If System.String.IsNullOrEmpty(ZadaneDatoveProstredie) Then ZadaneDatoveProstredie = String.Empty
@@ -929,7 +929,7 @@ Public Class SpustacieParametreEcoSun
 
         If Pokracuj AndAlso Not nerobInitData Then
             LogPrikazovehoRiadka.Info("Inicializujú sa aplikačné dáta.")
-            AppWin.InicializujData(, , , )
+            AppWin.InicializujData(EcoSpustit.Startovacieparametre, False)
             LogPrikazovehoRiadka.Info("Inicializácia aplikačných dát je dokončená.")
         End If
 
@@ -952,7 +952,7 @@ Public Class SpustacieParametreEcoSun
             SpravaDP.PovolitBezHesla = True
             .AutoDatabaseStart.NevytvaraDatabazuAkNieJe = 1
             If SpravaDP.AutoStart(True, "", "", Not bezDialogov) = True Then
-                AppWin.SpolocneAppBase.Zastupovanie = SpravaDP.JeZastupovanie
+                AppWin.AplikaciaData.SpolocneAppBase.Zastupovanie = SpravaDP.JeZastupovanie
 
                 Dim ZadaneDatoveProstredie As String = SpravaDP.PrihlasenyUzivatelHeslo
                 If System.String.IsNullOrEmpty(ZadaneDatoveProstredie) Then ZadaneDatoveProstredie = String.Empty
@@ -986,7 +986,7 @@ Public Class SpustacieParametreEcoSun
         SpravaDP.Dispose()
 
         If Pokracuj.Item1 AndAlso Not nerobInitData Then
-            AppWin.InicializujData(, , , )
+            AppWin.InicializujData(EcoSpustit.Startovacieparametre, False)
         End If
 
         Return Pokracuj

@@ -14,6 +14,20 @@ Public Class SpustacieParametreFw
     ''' <summary>The file named by the last message, for the main window to open.</summary>
     Public Shared volanySubor As String = String.Empty
 
+    ''' <summary>The start switch the program was called with (e.g. "-SILENT:", "-rGLS"); empty for a plain start.</summary>
+    Public Shared spustanciParam As String = String.Empty
+    ''' <summary>The data environment a switch logs into.</summary>
+    Public Shared volaneProstredie As String = String.Empty
+    ''' <summary>The user a switch logs in as.</summary>
+    Public Shared volaneMeno As String = String.Empty
+    ''' <summary>User name and password given on the command line for a switch's login.</summary>
+    Public Shared pouzivatel_m As String = String.Empty
+    Public Shared pouzivatel_h As String = String.Empty
+    ''' <summary>The switch's login needs no password (SpravaDatovehoProstredia.PovolitBezHesla).</summary>
+    Public Shared PovolitBezHesla As Boolean
+    ''' <summary>Why the last login of a switch failed; empty after a successful one.</summary>
+    Public Shared ChybovaHlaska As String = String.Empty
+
     <StructLayout(LayoutKind.Sequential)>
     Private Structure COPYDATASTRUCT
         Public dwData As IntPtr

@@ -41,15 +41,15 @@ Namespace Global.ObneDor.SelneRix.Win
         ''' </summary>
         Private Sub RozhodniImport(lTypExcelImportu As TypExcelImportu)
             Select Case lTypExcelImportu
-                Case TypExcelImportu.eImportExcelOsoby
+                Case TypExcelImportu.XlsImportOsoby
                     ImportXlsOsoby(OpenFileDialog)
-                Case TypExcelImportu.eImportExcelZmeny
+                Case TypExcelImportu.XlsImportZmeny
                     ImportXlsZmeny(OpenFileDialog)
-                Case TypExcelImportu.eImportExcelVyrobneOperacie
+                Case TypExcelImportu.XlsImportVyrobOperacie
                     ImportXlsVyrobneOperacie(OpenFileDialog)
-                Case TypExcelImportu.eImportExcelArtikle
+                Case TypExcelImportu.XlsImportArtikle
                     ImportXlsArtikle(OpenFileDialog)
-                Case TypExcelImportu.eImportExcelNormy
+                Case TypExcelImportu.XlsImportNormy
                     ImportXlsNormy(OpenFileDialog)
                 Case Else
                     ImportXlsVsetkyCiselniky(OpenFileDialog)

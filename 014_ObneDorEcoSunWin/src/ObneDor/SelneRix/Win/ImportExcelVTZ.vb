@@ -34,22 +34,22 @@ Namespace Global.ObneDor.SelneRix.Win
 				' InvalidCastException. For a kind not listed here, PDP is saved without any
 				' device link.
 				Select Case zariadenieUTZ.DruhUtz
-					Case EnumDruhUTZ.DopravneZariadenie
+					Case EnumDruhUTZ.Dopravné
 						PDP.ZariadenieDopravne = zariadenieUTZ
 						CType(zariadenieUTZ, tUtzZariadenieDopravne).DefiniciePrehliadok.Add(PDP)
-					Case EnumDruhUTZ.Elektricke
+					Case EnumDruhUTZ.Elektrické
 						PDP.ZariadenieElektricke = zariadenieUTZ
 						CType(zariadenieUTZ, tUtzZariadenieElektricke).DefiniciePrehliadok.Add(PDP)
-					Case EnumDruhUTZ.Plynove
+					Case EnumDruhUTZ.Plynové
 						PDP.ZariadeniePlynove = zariadenieUTZ
 						CType(zariadenieUTZ, tUtzZariadeniePlynove).DefiniciePrehliadok.Add(PDP)
-					Case EnumDruhUTZ.Tlakove
+					Case EnumDruhUTZ.Tlakové
 						PDP.ZariadenieTlakove = zariadenieUTZ
 						CType(zariadenieUTZ, tUtzZariadenieTlakove).DefiniciePrehliadok.Add(PDP)
-					Case EnumDruhUTZ.Zdvihacie
+					Case EnumDruhUTZ.Zdvíhacie
 						PDP.ZariadenieZdvihacie = zariadenieUTZ
 						CType(zariadenieUTZ, tUtzZariadenieZdvihacie).DefiniciePrehliadok.Add(PDP)
-					Case EnumDruhUTZ.Kontajner
+					Case EnumDruhUTZ.Kontajnery
 						PDP.Kontajner = CType(zariadenieUTZ, tUtzKontajner)
 						CType(zariadenieUTZ, tUtzKontajner).DefiniciePrehliadok.Add(PDP)
 				End Select
@@ -137,12 +137,12 @@ Namespace Global.ObneDor.SelneRix.Win
 				skupina.SkupinaKod = lSkupinaKod
 				' Fire closure groups get a prefix on the name only. Lookup is by kind and code,
 				' so the prefix does not affect matching.
-				If lDruhVtz = EnumDruhVTZ.PozUzaver Then
+				If lDruhVtz = EnumDruhVTZ.Uzavery Then
 					skupina.SkupinaNazov = "Požiarny uzáver - " & lSkupinaNazov
 				Else
 					skupina.SkupinaNazov = lSkupinaNazov
 				End If
-				If (lDruhVtz = EnumDruhVTZ.Elektricke) Then
+				If (lDruhVtz = EnumDruhVTZ.Elektrické) Then
 					skupina.TypZariadeniaElektricke = EnumTypCiselnika.RozvadzaceNN
 					skupina.KategReviznejSpravy = GetKategRevSpravyElektricke(lDruhVtz, EnumTypCiselnika.RozvadzaceNN, lSkupinaKod, uow, True)
 				Else
@@ -197,7 +197,7 @@ Namespace Global.ObneDor.SelneRix.Win
 			Dim NazovVykonavatel As String = "Revízny technik"
 			' Calibration groups use their own inspection name and executor; all other kinds share
 			' the defaults above.
-			If lDruhVtz = EnumDruhVTZ.Kalibracia Then
+			If lDruhVtz = EnumDruhVTZ.Kalibrácia Then
 				NazovPrehliadky = "Pravidelná kalibrácia"
 				NazovVykonavatel = "Autorizovaná osoba"
 			End If
@@ -224,7 +224,7 @@ Namespace Global.ObneDor.SelneRix.Win
 			' cisSkupiny can skip this block and make the function return Nothing. AddNew is not
 			' read; missing kinds, executors and definitions are always created.
 			If (cisSkupiny IsNot Nothing) And (druhPrehliadky IsNot Nothing) And (revtech IsNot Nothing) Then
-				If lDruhVtz = EnumDruhVTZ.Elektricke Then
+				If lDruhVtz = EnumDruhVTZ.Elektrické Then
 					dp = uow.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND SkupinaVtz = ? AND DruhPrehliadky = ? AND TypZariadeniaElektricke = ?", lDruhVtz, cisSkupiny.Oid, druhPrehliadky.Oid, lTypElektricke))
 				Else
 					dp = uow.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND SkupinaVtz = ? AND DruhPrehliadky = ?", lDruhVtz, cisSkupiny.Oid, druhPrehliadky.Oid))
@@ -257,7 +257,7 @@ Namespace Global.ObneDor.SelneRix.Win
 					dp.VynechatNoveZariadenie = False
 					' When lDruhVtz is Elektricke, lTypElektricke must be numeric text, or CInt
 					' throws.
-					If lDruhVtz = EnumDruhVTZ.Elektricke Then dp.TypZariadeniaElektricke = CInt(lTypElektricke)
+					If lDruhVtz = EnumDruhVTZ.Elektrické Then dp.TypZariadeniaElektricke = CInt(lTypElektricke)
 					dp.SaveAndCommit()
 				End If
 			End If
@@ -288,7 +288,7 @@ Namespace Global.ObneDor.SelneRix.Win
 				revtech.Save()
 			End If
 			If (cisSkupiny IsNot Nothing) And (druhPrehliadky IsNot Nothing) And (revtech IsNot Nothing) Then
-				If lDruhVtz = EnumDruhVTZ.Elektricke Then
+				If lDruhVtz = EnumDruhVTZ.Elektrické Then
 					dp = uow.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND SkupinaVtz = ? AND DruhPrehliadky = ? AND TypZariadeniaElektricke = ?", lDruhVtz, cisSkupiny.Oid, druhPrehliadky.Oid, lTypElektricke))
 				Else
 					dp = uow.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND SkupinaVtz = ? AND DruhPrehliadky = ?", lDruhVtz, cisSkupiny.Oid, druhPrehliadky.Oid))
@@ -306,7 +306,7 @@ Namespace Global.ObneDor.SelneRix.Win
 					dp.Mierka = lMierka
 					dp.GenerujPodla = EnumGenerujPodla.TypuVTZ
 					dp.VynechatNoveZariadenie = False
-					If lDruhVtz = EnumDruhVTZ.Elektricke Then dp.TypZariadeniaElektricke = lTypElektricke
+					If lDruhVtz = EnumDruhVTZ.Elektrické Then dp.TypZariadeniaElektricke = lTypElektricke
 					dp.SaveAndCommit()
 				End If
 			End If
