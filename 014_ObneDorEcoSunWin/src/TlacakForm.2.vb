@@ -19,9 +19,6 @@ Partial Public Class TlacakForm
     Inherits bXtraFormEcoSun
 
 #Region "Property"
-    Public Property typStuba As Integer = 0
-    Public Property SelectedDataSource As Object = Nothing
-    Public Property EditObject As Object = Nothing
     Public WithEvents PomOdkladaciObjektPreTlacak As New OdkladaciObjektPreTlacak
     Private Function CestaMemo() As String
         ' The path is built once per form instance and then reused, with one file per application.

@@ -13,13 +13,11 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 Imports ObneDor.SelneRix.Data
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class TlacakForm
     Inherits bXtraFormSelneRix
 
-    Friend WithEvents BDateEditDatumTlace As bDateEdit
 
-    Public oNodeHelper As TlacakNodeHelper
 
     <DebuggerDisplay("{NodeNazov}")>
     Public Structure TlacakTreeItem
@@ -52,9 +50,9 @@ Partial Public Class TlacakForm
 
         Public TypParametrov As Type
 
-        Public Defaultny As DataModel.eOblubeneStav
+        Public Defaultny As eOblubeneStav
 
-        Public TypStav As DataModel.eTypStav
+        Public TypStav As eTypStav
 
         Public NazovRepxVlastne As String
 
@@ -65,9 +63,7 @@ Partial Public Class TlacakForm
 
     End Structure
 
-    Public PoslednePouzitePocasBehuSpolocne As Integer
 
-    Public PoslednePouzitePocasBehuGridove As Integer
 
     ''' <summary>
     ''' Vráti aktuálny index zostavy
@@ -102,10 +98,8 @@ Partial Public Class TlacakForm
     End Function
 
 
-    Public objtParametreReport As tParametreReport
 
 
-    Public VlastnyUow As UnitOfWorkSelneRix
 
     Private Sub BDateEditDatumTlace_EditValueChanged(sender As Object, e As EventArgs) Handles BDateEditDatumTlace.EditValueChanged
         ' Without a unit of work, neither the user setting nor objtParametreReport is updated, so
