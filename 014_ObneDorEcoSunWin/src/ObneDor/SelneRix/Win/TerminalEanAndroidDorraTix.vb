@@ -7,7 +7,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 Imports ObneDor.Fw.Win.Info
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class TerminalEanAndroidDorraTix
 Inherits TerminalEanAutomat
 
