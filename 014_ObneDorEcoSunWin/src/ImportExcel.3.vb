@@ -239,7 +239,7 @@ Partial Public Class ImportExcel
         VetaPrehliadka.DefiniciaPrehliadky = lDefinicia
         VetaPrehliadka.Zodpovedny = lZariadeniePhp.Technik
         Dim lTypAktivity As tTypAktivity = Nothing
-        lTypAktivity = uow.FindObject(Of tTypAktivity)(CriteriaOperator.Parse("Nazov=?", Konstanty.STR_TypUlohyPrehliadkyVtz))
+        lTypAktivity = uow.FindObject(Of tTypAktivity)(CriteriaOperator.Parse("Nazov=?", Data.Konstanty.STR_TypUlohyPrehliadkyVtz))
         ' The planned activity is set only when a type with that name exists; otherwise it keeps
         ' its previous value.
         If lTypAktivity IsNot Nothing Then

@@ -354,7 +354,7 @@ Partial Public Class ImportExcel
 
 	Public Sub ImportXLSPocitadla()
 		OpenFileDialog = New OpenFileDialog()
-		Dim filePath As String = Microsoft.Win32.Registry.GetValue(Konstanty.GetRegKeyObneDor(oAplikaciaData), "FileImportPocitadlaRC", "")
+		Dim filePath As String = Microsoft.Win32.Registry.GetValue(Fw.Data.Konstanty.GetRegKeyObneDor(oAplikaciaData), "FileImportPocitadlaRC", "")
 		If Not String.IsNullOrEmpty(filePath) Then
 			' A remembered file is offered only if it still exists, otherwise defdir keeps its
 			' earlier value.
@@ -374,7 +374,7 @@ Partial Public Class ImportExcel
 			ImportXlsPocitadlo(OpenFileDialog)
 			filePath = OpenFileDialog.FileName
 			' The path is remembered only after an import confirmed with OK.
-			Microsoft.Win32.Registry.SetValue(Konstanty.GetRegKeyObneDor(oAplikaciaData), "FileImportPocitadlaRC", filePath)
+			Microsoft.Win32.Registry.SetValue(Fw.Data.Konstanty.GetRegKeyObneDor(oAplikaciaData), "FileImportPocitadlaRC", filePath)
 		End If
 
 		AplikaciaWin.MainForm.ShowProgressForm = False

@@ -423,7 +423,7 @@ Public Class ImportRALRAREX
                 UpdateFieldFunkcia(oCRM, "Funkcia", oRALRAREX.Technik, oRALRAREX.Ekonom, oRALRAREX.Konatel)
                 UpdateFieldTabulka(oCRM, GetType(tTitul), "Titul", "Titul", oRALRAREX.Titul)
 
-                If oRALRAREX.Telefon IsNot Nothing Then UpdateFieldKomunikacneCislo(oCRM, GetType(tKomunikacneCislo), Nothing, oCRM, "Telefon", "Cislo", oRALRAREX.Telefon, eTypCisla.Telefonne)
+                If oRALRAREX.Telefon IsNot Nothing Then UpdateFieldKomunikacneCislo(oCRM, GetType(tKomunikacneCislo), Nothing, oCRM, "Telefon", "Cislo", oRALRAREX.Telefon, eTypCisla.Telefón)
                 If oRALRAREX.Mail IsNot Nothing Then UpdateFieldKomunikacneCislo(oCRM, GetType(tKomunikacneCislo), Nothing, oCRM, "Mail", "Cislo", oRALRAREX.Mail, eTypCisla.Mail)
 
                 If bolZmeneny Then
@@ -464,7 +464,7 @@ Public Class ImportRALRAREX
             oCRM.Zaradenie = GetZaradenieOsoby("Konateľ")
         End If
 
-        DatoveFunkcieEcosun.AddCislo(oCRM, UowCRM, Left(oRALRAREX.Telefon, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Telefonne)
+        DatoveFunkcieEcosun.AddCislo(oCRM, UowCRM, Left(oRALRAREX.Telefon, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Telefón)
         DatoveFunkcieEcosun.AddCislo(oCRM, UowCRM, Left(oRALRAREX.Mail, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Mail)
 
         ' Outside protocol mode each new person is committed immediately together with its
@@ -726,8 +726,8 @@ Public Class ImportRALRAREX
                     UpdateFieldTabulka(oCRM, GetType(tZaradenieOsoby), "Zaradenie", "Funkcia", objRALRAREX.Funkcia)
 
                     If objRALRAREX.Mail IsNot Nothing Then UpdateFieldKomunikacneCislo(oCRM, GetType(tKomunikacneCislo), Nothing, oCRM, "Mail", "Cislo", objRALRAREX.Mail, eTypCisla.Mail)
-                    If objRALRAREX.Telefon IsNot Nothing Then UpdateFieldKomunikacneCislo(oCRM, GetType(tKomunikacneCislo), Nothing, oCRM, "Telefon", "Cislo", objRALRAREX.Telefon, eTypCisla.Telefonne)
-                    If objRALRAREX.Mobil IsNot Nothing Then UpdateFieldKomunikacneCislo(oCRM, GetType(tKomunikacneCislo), Nothing, oCRM, "Mobil", "Cislo", objRALRAREX.Mobil, eTypCisla.Mobilne)
+                    If objRALRAREX.Telefon IsNot Nothing Then UpdateFieldKomunikacneCislo(oCRM, GetType(tKomunikacneCislo), Nothing, oCRM, "Telefon", "Cislo", objRALRAREX.Telefon, eTypCisla.Telefón)
+                    If objRALRAREX.Mobil IsNot Nothing Then UpdateFieldKomunikacneCislo(oCRM, GetType(tKomunikacneCislo), Nothing, oCRM, "Mobil", "Cislo", objRALRAREX.Mobil, eTypCisla.Mobil)
 
                     UpdatePostZV(GetOrganizacia(objRALRAREX.IdObjektu), objRALRAREX.Id, objRALRAREX.Funkcia)
 
@@ -821,8 +821,8 @@ Public Class ImportRALRAREX
         oCRM.Zaradenie = GetZaradenieOsoby(oRALRAREX.Funkcia)
 
         DatoveFunkcieEcosun.AddCislo(oCRM, UowCRM, Left(oRALRAREX.Mail, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Mail)
-        DatoveFunkcieEcosun.AddCislo(oCRM, UowCRM, Left(oRALRAREX.Telefon, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Telefonne)
-        DatoveFunkcieEcosun.AddCislo(oCRM, UowCRM, Left(oRALRAREX.Mobil, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Mobilne)
+        DatoveFunkcieEcosun.AddCislo(oCRM, UowCRM, Left(oRALRAREX.Telefon, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Telefón)
+        DatoveFunkcieEcosun.AddCislo(oCRM, UowCRM, Left(oRALRAREX.Mobil, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Mobil)
 
         If oAplikaciaData.Nastavenia.Uzivatel.ProtokolovyRezimDomusImportu = False Then oCRM.SaveAndCommit()
     End Sub
@@ -924,9 +924,9 @@ Public Class ImportRALRAREX
                 UpdateFieldAdresaDodavatel(oCRM, GetType(tAdresa), oRALRAREX, oCRM, "FakturacnaAdresa", "PSC", oRALRAREX.PSC)
                 UpdateFieldStat(oCRM, GetType(tAdresa), oCRM, "FakturacnaAdresa", "Stat", oRALRAREX.Stat)
 
-                If oRALRAREX.Telefon IsNot Nothing Then UpdateFieldKomunikacneCislo(oCRM, GetType(tKomunikacneCislo), oCRM, Nothing, "Telefon", "Cislo", oRALRAREX.Telefon, eTypCisla.Telefonne)
+                If oRALRAREX.Telefon IsNot Nothing Then UpdateFieldKomunikacneCislo(oCRM, GetType(tKomunikacneCislo), oCRM, Nothing, "Telefon", "Cislo", oRALRAREX.Telefon, eTypCisla.Telefón)
                 If oRALRAREX.Fax IsNot Nothing Then UpdateFieldKomunikacneCislo(oCRM, GetType(tKomunikacneCislo), oCRM, Nothing, "Telefon", "Cislo", oRALRAREX.Fax, eTypCisla.Fax)
-                If oRALRAREX.Mobil IsNot Nothing Then UpdateFieldKomunikacneCislo(oCRM, GetType(tKomunikacneCislo), oCRM, Nothing, "Mobil", "Cislo", oRALRAREX.Mobil, eTypCisla.Mobilne)
+                If oRALRAREX.Mobil IsNot Nothing Then UpdateFieldKomunikacneCislo(oCRM, GetType(tKomunikacneCislo), oCRM, Nothing, "Mobil", "Cislo", oRALRAREX.Mobil, eTypCisla.Mobil)
                 If oRALRAREX.Mail IsNot Nothing Then UpdateFieldKomunikacneCislo(oCRM, GetType(tKomunikacneCislo), oCRM, Nothing, "Mail", "Cislo", oRALRAREX.Mail, eTypCisla.Mail)
 
                 UpdateField(oCRM, "Web", Left(oRALRAREX.Web, oAplikaciaData.GetMaxPropertySize(GetType(tOrganizacia), "Web")))
@@ -960,9 +960,9 @@ Public Class ImportRALRAREX
         ' FyzickaOsobaINT = 1 marks a natural person. Any other value, including 0, is stored
         ' as a legal entity.
         If oRALRAREX.FyzickaOsobaINT = 1 Then
-            oCRM.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba
+            oCRM.PravnySubjekt = EnumPravnySubjekt.Fyzický
         Else
-            oCRM.PravnySubjekt = EnumPravnySubjekt.PravnickaOsoba
+            oCRM.PravnySubjekt = EnumPravnySubjekt.Právnický
         End If
         oCRM.TypPartnera = EnumTypPartnera.Dodavatel
 
@@ -970,9 +970,9 @@ Public Class ImportRALRAREX
             oCRM.FakturacnaAdresa = GetAdresaDodavatel(oRALRAREX, oCRM)
         End If
 
-        DatoveFunkcieEcosun.AddCislo(oCRM, UowCRM, Left(oRALRAREX.Telefon, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Telefonne)
+        DatoveFunkcieEcosun.AddCislo(oCRM, UowCRM, Left(oRALRAREX.Telefon, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Telefón)
         DatoveFunkcieEcosun.AddCislo(oCRM, UowCRM, Left(oRALRAREX.Fax, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Fax)
-        DatoveFunkcieEcosun.AddCislo(oCRM, UowCRM, Left(oRALRAREX.Mobil, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Mobilne)
+        DatoveFunkcieEcosun.AddCislo(oCRM, UowCRM, Left(oRALRAREX.Mobil, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Mobil)
         DatoveFunkcieEcosun.AddCislo(oCRM, UowCRM, Left(oRALRAREX.Mail, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Mail)
 
         oCRM.Web = Left(oRALRAREX.Web, oAplikaciaData.GetMaxPropertySize(GetType(tOrganizacia), "Web"))
@@ -988,7 +988,7 @@ Public Class ImportRALRAREX
         If soSchvalovanim Then
             WfsHelper.PoslatDodavatelaNaSchvalenie(AplikaciaWin, oCRM, 8101)
         Else
-            oCRM.Schvalenie = eWfsStavZaznamu.Schvaleny
+            oCRM.StavSchvalenia = eWfsStavZaznamu.Schválené
         End If
 
         ' The commit goes through the organization's own unit of work. It also writes the
@@ -1222,7 +1222,7 @@ Public Class ImportRALRAREX
                         definiciaDoLimitu1.Nazov = "Schvaľovanie " & nazovTypu & " pre BD " & idObjektu & " - do limitu jedného zástupcu vlastníkov"
                         definiciaDoLimitu1.Typ = TypWfsSchvalovania
                         definiciaDoLimitu1.NadSumu = CDec(zaVlastnikov1s)
-                        VytvorKrokDefinicieSchvalovaniaZV(definiciaDoLimitu1, eWfsTrebaNaSchvalenie.Jedneho)
+                        VytvorKrokDefinicieSchvalovaniaZV(definiciaDoLimitu1, eWfsTrebaNaSchvalenie.Jeden)
                         definiciaDoLimitu1.Save()
                     End If
                 End If
@@ -1236,7 +1236,7 @@ Public Class ImportRALRAREX
                         definiciaDoLimitu2.Nazov = "Schvaľovanie " & nazovTypu & " pre BD " & idObjektu & " - do limitu dvoch zástupcov vlastníkov"
                         definiciaDoLimitu2.Typ = TypWfsSchvalovania
                         definiciaDoLimitu2.NadSumu = CDec(zaVlastnikov2)
-                        VytvorKrokDefinicieSchvalovaniaZV(definiciaDoLimitu2, eWfsTrebaNaSchvalenie.Dvoch)
+                        VytvorKrokDefinicieSchvalovaniaZV(definiciaDoLimitu2, eWfsTrebaNaSchvalenie.Dvaja)
                         definiciaDoLimitu2.Save()
                     End If
                 End If
@@ -1250,7 +1250,7 @@ Public Class ImportRALRAREX
                         definiciaDoLimitu3.Nazov = "Schvaľovanie " & nazovTypu & " pre BD " & idObjektu & " - do limitu troch zástupcov vlastníkov"
                         definiciaDoLimitu3.Typ = TypWfsSchvalovania
                         definiciaDoLimitu3.NadSumu = CDec(zaVlastnikov2s)
-                        VytvorKrokDefinicieSchvalovaniaZV(definiciaDoLimitu3, eWfsTrebaNaSchvalenie.Troch)
+                        VytvorKrokDefinicieSchvalovaniaZV(definiciaDoLimitu3, eWfsTrebaNaSchvalenie.Traja)
                         definiciaDoLimitu3.Save()
                     End If
                 End If
@@ -1264,7 +1264,7 @@ Public Class ImportRALRAREX
                         definiciaDoLimituN.Nazov = "Schvaľovanie " & nazovTypu & " pre BD " & idObjektu & " - do limitu viacerých zástupcov vlastníkov"
                         definiciaDoLimituN.Typ = TypWfsSchvalovania
                         definiciaDoLimituN.NadSumu = CDec(zaVlastnikov3)
-                        VytvorKrokDefinicieSchvalovaniaZV(definiciaDoLimituN, eWfsTrebaNaSchvalenie.Viacero)
+                        VytvorKrokDefinicieSchvalovaniaZV(definiciaDoLimituN, eWfsTrebaNaSchvalenie.Nadpolovičná_väčšina)
                         definiciaDoLimituN.Save()
                     End If
                 End If
@@ -1278,7 +1278,7 @@ Public Class ImportRALRAREX
                         definiciaDoLimituA.Nazov = "Schvaľovanie " & nazovTypu & " pre BD " & idObjektu & " - do limitu všetkých zástupcov vlastníkov"
                         definiciaDoLimituA.Typ = TypWfsSchvalovania
                         definiciaDoLimituA.NadSumu = CDec(zaVlastnikovN)
-                        VytvorKrokDefinicieSchvalovaniaZV(definiciaDoLimituA, eWfsTrebaNaSchvalenie.Vsetkych)
+                        VytvorKrokDefinicieSchvalovaniaZV(definiciaDoLimituA, eWfsTrebaNaSchvalenie.Všetci)
                         definiciaDoLimituA.Save()
                     End If
                 End If
@@ -1316,10 +1316,10 @@ Public Class ImportRALRAREX
         definiciaKrok = New tWfsDefiniciaKrok(UowCRM)
         definiciaKrok.Krok = 1
         definiciaKrok.Nazov = "1. úroveň"
-        definiciaKrok.PotrebnyPocetNaSchvalenie = eWfsTrebaNaSchvalenie.Vsetkych
+        definiciaKrok.PotrebnyPocetNaSchvalenie = eWfsTrebaNaSchvalenie.Všetci
         definiciaKrok.AdresatiPosty = ZTextovUrobPosty("Technik")
         definiciaKrok.DniAutomatickyUkoncit = 1
-        definiciaKrok.AutomatickyUkoncitAko = eWfsAutomatStav.Neschvalit
+        definiciaKrok.AutomatickyUkoncitAko = eWfsAutomatStav.Zamietnuté
         definiciaKrok.DniOpakovatVyzvuNaSchvalenie = 1
         definiciaKrok.PracovneDni = True
         definiciaKrok.NotifikaciaSchvaleneAdresatiPosty = ZTextovUrobPosty("Ekonóm")
@@ -1339,11 +1339,11 @@ Public Class ImportRALRAREX
         definiciaKrok = New tWfsDefiniciaKrok(UowCRM)
         definiciaKrok.Krok = 1
         definiciaKrok.Nazov = "1. úroveň"
-        definiciaKrok.PotrebnyPocetNaSchvalenie = eWfsTrebaNaSchvalenie.Vsetkych
+        definiciaKrok.PotrebnyPocetNaSchvalenie = eWfsTrebaNaSchvalenie.Všetci
         definiciaKrok.AdresatiPosty = ZTextovUrobPosty("Technik")
         definiciaKrok.KrokPoSchvaleni = 2
         definiciaKrok.DniAutomatickyUkoncit = 3
-        definiciaKrok.AutomatickyUkoncitAko = eWfsAutomatStav.Schvalit
+        definiciaKrok.AutomatickyUkoncitAko = eWfsAutomatStav.Schválené
         definiciaKrok.DniOpakovatVyzvuNaSchvalenie = 1
         definiciaKrok.PracovneDni = True
         definiciaKrok.NotifikaciaNeschvaleneAdresatiPosty = ZTextovUrobPosty("Dodávateľ, Konateľ")
@@ -1358,7 +1358,7 @@ Public Class ImportRALRAREX
         definiciaKrok.AdresatiPosty = ZTextovUrobPosty("Zástupca vlastníkov, Zástupca vlastníkov s podpísaným poučením")
         definiciaKrok.KrokPoSchvaleni = 0
         definiciaKrok.DniAutomatickyUkoncit = 10
-        definiciaKrok.AutomatickyUkoncitAko = eWfsAutomatStav.Neschvalit
+        definiciaKrok.AutomatickyUkoncitAko = eWfsAutomatStav.Zamietnuté
         definiciaKrok.DniOpakovatVyzvuNaSchvalenie = 1
         definiciaKrok.PracovneDni = True
         definiciaKrok.NotifikaciaSchvaleneAdresatiPosty = ZTextovUrobPosty("Dodávateľ, Ekonóm, Technik")
@@ -1377,11 +1377,11 @@ Public Class ImportRALRAREX
         definiciaKrok = New tWfsDefiniciaKrok(UowCRM)
         definiciaKrok.Krok = 1
         definiciaKrok.Nazov = "1. úroveň"
-        definiciaKrok.PotrebnyPocetNaSchvalenie = eWfsTrebaNaSchvalenie.Vsetkych
+        definiciaKrok.PotrebnyPocetNaSchvalenie = eWfsTrebaNaSchvalenie.Všetci
         definiciaKrok.AdresatiPosty = ZTextovUrobPosty("Technik")
         definiciaKrok.KrokPoSchvaleni = 2
         definiciaKrok.DniAutomatickyUkoncit = 1
-        definiciaKrok.AutomatickyUkoncitAko = eWfsAutomatStav.Neschvalit
+        definiciaKrok.AutomatickyUkoncitAko = eWfsAutomatStav.Zamietnuté
         definiciaKrok.DniOpakovatVyzvuNaSchvalenie = 1
         definiciaKrok.PracovneDni = True
         definiciaKrok.NotifikaciaNeschvaleneAdresatiPosty = ZTextovUrobPosty("Dodávateľ, Konateľ")
@@ -1392,11 +1392,11 @@ Public Class ImportRALRAREX
         definiciaKrok = New tWfsDefiniciaKrok(UowCRM)
         definiciaKrok.Krok = 2
         definiciaKrok.Nazov = "2. úroveň"
-        definiciaKrok.PotrebnyPocetNaSchvalenie = eWfsTrebaNaSchvalenie.Jedneho
+        definiciaKrok.PotrebnyPocetNaSchvalenie = eWfsTrebaNaSchvalenie.Jeden
         definiciaKrok.AdresatiPosty = ZTextovUrobPosty("Konateľ")
         definiciaKrok.KrokPoSchvaleni = 0
         definiciaKrok.DniAutomatickyUkoncit = 10
-        definiciaKrok.AutomatickyUkoncitAko = eWfsAutomatStav.Neschvalit
+        definiciaKrok.AutomatickyUkoncitAko = eWfsAutomatStav.Zamietnuté
         definiciaKrok.DniOpakovatVyzvuNaSchvalenie = 2
         definiciaKrok.PracovneDni = True
         definiciaKrok.NotifikaciaSchvaleneAdresatiPosty = ZTextovUrobPosty("Dodávateľ, Ekonóm, Technik")

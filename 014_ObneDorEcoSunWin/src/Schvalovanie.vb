@@ -43,7 +43,7 @@ Public Class Schvalovanie
         Dim prilohy As New List(Of IO.FileInfo)
         Dim Prilohovysubor As IO.FileInfo
         If lAplikaciaData.SpolocneAppData.CC Then
-            If uloha.Pripad IsNot Nothing AndAlso uloha.Pripad.Typ = eTypPripadu.Poziadavka AndAlso uloha.SchvalovanieStav = EnumStavSchvalovania.SchvalovanieUlohy_Schvalene AndAlso uloha.Aktivita IsNot Nothing AndAlso uloha.Aktivita.Nazov = Konstanty.STR_TypUlohyFinalneSchvalovanie Then
+            If uloha.Pripad IsNot Nothing AndAlso uloha.Pripad.Typ = eTypPripadu.Poziadavka AndAlso uloha.SchvalovanieStav = EnumStavSchvalovania.SchvalovanieUlohy_Schvalene AndAlso uloha.Aktivita IsNot Nothing AndAlso uloha.Aktivita.Nazov = Data.Konstanty.STR_TypUlohyFinalneSchvalovanie Then
                 Dim mailaQuestor As String = "accounting.services@client-one.example"
                 Dim lKategoria As String = "CC"
                 Dim lFinalneSchvalenieMail As Object = Nothing
@@ -159,7 +159,7 @@ Public Class Schvalovanie
         Dim PocetSchvalenychUloh As Integer = CInt(lUow.Evaluate(GetType(tUloha), CriteriaOperator.Parse("Count()"), CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND SchvalovanieStav = ?", EditUloha.Pripad, "Schvaľovanie", EnumStavSchvalovania.SchvalovanieUlohy_Schvalene)))
         ' Final approval is counted by the activity name in Konstanty, while all the other counts
         ' use "Schvaľovanie".
-        Dim PocetFinalnychSchvalenychUloh As Integer = CInt(lUow.Evaluate(GetType(tUloha), CriteriaOperator.Parse("Count()"), CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND SchvalovanieStav = ?", EditUloha.Pripad, Konstanty.STR_TypUlohyFinalneSchvalovanie, EnumStavSchvalovania.SchvalovanieUlohy_Schvalene)))
+        Dim PocetFinalnychSchvalenychUloh As Integer = CInt(lUow.Evaluate(GetType(tUloha), CriteriaOperator.Parse("Count()"), CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND SchvalovanieStav = ?", EditUloha.Pripad, Data.Konstanty.STR_TypUlohyFinalneSchvalovanie, EnumStavSchvalovania.SchvalovanieUlohy_Schvalene)))
         Dim PocetOdmietnutychUloh As Integer = CInt(lUow.Evaluate(GetType(tUloha), CriteriaOperator.Parse("Count()"), CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND SchvalovanieStav = ?", EditUloha.Pripad, "Schvaľovanie", EnumStavSchvalovania.SchvalovanieUlohy_Odmietnute)))
 
         Dim PocetDokoncenychSchvalovacichUloh As Integer = CInt(lUow.Evaluate(GetType(tUloha), CriteriaOperator.Parse("Count()"), CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND Dokoncene = 1", EditUloha.Pripad, "Schvaľovanie")))

@@ -58,3 +58,16 @@ namespace DevExpress.Xpo
         }
     }
 }
+
+namespace DevExpress.Xpo
+{
+    public partial class XPCollection
+    {
+        /// <summary>The class the collection holds; settable as the forms' designers set it.</summary>
+        public new Type ObjectType
+        {
+            get => base.ObjectType;
+            set { ObjectClassInfo = value == null ? null : (Session != null ? Session.GetClassInfo(value) : XpoDefault.Dictionary.GetClassInfo(value)); }
+        }
+    }
+}
