@@ -60,11 +60,11 @@ Public Class Pripomienky
                 ' With Nortevik on, due inspections are shown regardless of who is responsible for
                 ' them. Tasks on devices in the decommissioned state are left out, and a
                 ' device with no state still counts.
-                Criteria2 = CriteriaOperator.Parse("[Vtz] = ? and [Dokoncene] = ? and [JePripomienka] = ? and [PripomienkaTermin] <= ? and [PlanAktivita.Nazov] = ? and ([Zariadenie.Stav] IS NULL Or [Zariadenie.Stav.Nazov] <> ?)", True, False, True, Now, Data.Konstanty.STR_TypUlohyPrehliadkyVtz, Data.Konstanty.STR_ZariadenieVyradeneZPrevadzky)
+                Criteria2 = CriteriaOperator.Parse("[Vtz] = ? and [Dokoncene] = ? and [JePripomienka] = ? and [PripomienkaTermin] <= ? and [PlanAktivita.Nazov] = ? and ([Zariadenie.Stav] IS NULL Or [Zariadenie.Stav.Nazov] <> ?)", True, False, True, Now, EcoSun.Data.Konstanty.STR_TypUlohyPrehliadkyVtz, EcoSun.Data.Konstanty.STR_ZariadenieVyradeneZPrevadzky)
             Else
-                Criteria2 = CriteriaOperator.Parse("[Vtz] = ? and [Dokoncene] = ? and [Zodpovedny.Oid] = ? and [JePripomienka] = ? and [PripomienkaTermin] <= ? and [PlanAktivita.Nazov] = ? and ([Zariadenie.Stav] IS NULL Or [Zariadenie.Stav.Nazov] <> ?)", True, False, UzivatelOid, True, Now, Data.Konstanty.STR_TypUlohyPrehliadkyVtz, Data.Konstanty.STR_ZariadenieVyradeneZPrevadzky)
+                Criteria2 = CriteriaOperator.Parse("[Vtz] = ? and [Dokoncene] = ? and [Zodpovedny.Oid] = ? and [JePripomienka] = ? and [PripomienkaTermin] <= ? and [PlanAktivita.Nazov] = ? and ([Zariadenie.Stav] IS NULL Or [Zariadenie.Stav.Nazov] <> ?)", True, False, UzivatelOid, True, Now, EcoSun.Data.Konstanty.STR_TypUlohyPrehliadkyVtz, EcoSun.Data.Konstanty.STR_ZariadenieVyradeneZPrevadzky)
             End If
-            Criteria3 = CriteriaOperator.Parse("[Vtz] = ? and [Dokoncene] = ? and [Zodpovedny.Oid] = ? and [JePripomienka] = ? and [PripomienkaTermin] <= ? and [PlanAktivita.Nazov] = ?", True, False, UzivatelOid, True, Now, Data.Konstanty.STR_TypUlohySkolenieVtz)
+            Criteria3 = CriteriaOperator.Parse("[Vtz] = ? and [Dokoncene] = ? and [Zodpovedny.Oid] = ? and [JePripomienka] = ? and [PripomienkaTermin] <= ? and [PlanAktivita.Nazov] = ?", True, False, UzivatelOid, True, Now, EcoSun.Data.Konstanty.STR_TypUlohySkolenieVtz)
             Criteria4 = CriteriaOperator.Parse("[Cmms] = ? and [Dokoncene] = ? and [Zodpovedny.Oid] = ? and [JePripomienka] = ? and [PripomienkaTermin] <= ?", True, False, UzivatelOid, True, Now)
 
             If Nastavenia.CrmZobrazovatPripomienky Then
