@@ -7,37 +7,13 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 Imports ObneDor.Fw.Win.Formulare
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 ''' <summary>
 ''' Editor pokladnicneho dokladu.
 ''' </summary>
 Partial Public Class EditPenaznyDennik
     Inherits EditPenaznyDennikBase
 
-    Friend WithEvents layDph3 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCalcEditZakladZnizena2 As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BLayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCalcEditDphZnizena2 As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents EmptySpaceItem21 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents BLayoutControlItem10 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCalcEditSpoluZnizena2 As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BLayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents EmptySpaceItem11 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents BLookUpEditXpcPredkon As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BEmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BCheckEditPovolitZmenuDPH As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents layPovolitUpravuDPH As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCalcEditPreplatokUhrady As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents layBCalcEditPreplatokUhrady As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCalcEditPreplatokDoklad As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents layBCalcEditPreplatokDoklad As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents EmptySpaceItem22 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents EmptySpaceItem23 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents EmptySpaceItem24 As DevExpress.XtraLayout.EmptySpaceItem
 
     ''' <summary>
     ''' Throws if AplikaciaData is not AplikaciaDataSelnerix.

@@ -7,7 +7,7 @@ Imports DevExpress.XtraEditors.ButtonsPanelControl
 Imports ObneDor.SelneRix.Data.MailyMerge
 Imports System.IO
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class EditPosta
     Inherits ObneDor.Fw.Win._frmEditDetail
 

@@ -11,7 +11,7 @@ Imports ObneDor.Fw.Win
 Imports ObneDor.Fw.Data
 Imports DevExpress.Utils
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class EditPredpisUlohy
   Inherits _frmEditDetail
 

@@ -4,77 +4,10 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class EditPripadServis
     Inherits EditPripadBase
 
-    Friend WithEvents BGridLookUpEditOrganizacia As ObneDor.Fw.Win.bSearchLookUpEditLinq
-    Friend WithEvents tabPoznamka As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabUlohy As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabPodpripady As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabZariadenia As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabPrilohy As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabVykazPrac As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents BTextEditCislo As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BTextEditPopis As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BGridLookUpEditNadProjekt As bSearchLookUpEditLinqPripad
-    Friend WithEvents BLookUpKategoria As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BDateEditTerminDokoncenia As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BLookUpZodpovedny As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpStav As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents ImageComboBoxEditPriorita As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BCalcEditPercenta As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCheckDokonceny As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BLookUpPodkategoria As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BDateEditDatumVytvorenia As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BLookUpVytvoril As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BCalcEditVynosyPlan As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BTextEditPopis2 As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BDateEditOtvorene As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BCalcEditVynosy As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BDateEditUzavrete As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BCheckedComboBoxDalsiZodp As ObneDor.Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents BSearchLookUpEditPartner As ObneDor.Fw.Win.bSearchLookUpEditLinq
-    Friend WithEvents tabVE As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabOD As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabBilancia As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents BCheckEditSledovakAkoZakazku As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BGridLookUpEditPrevadzka As ObneDor.Fw.Win.bSearchLookUpEditLinq
-    Friend WithEvents BGridLookUpEditZariadenie As ObneDor.Fw.Win.bSearchLookUpEditLinq
-    Friend WithEvents tabSpravy As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents BCheckedComboBoxEditXpcPodKategorie As ObneDor.Fw.Win.bCheckedComboBoxEditXpc
-    Friend WithEvents BLookUpKategoria2 As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BImageComboBoxEditPrioritaZALDERA As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BLookUpEditXpcHS As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents EditPrislusenstvo As bMemoEdit
-    Friend WithEvents EditPopisPrac As ObneDor.Fw.Win.bMemoEdit
-    Friend WithEvents EditStavPriPreberani As ObneDor.Fw.Win.bMemoEdit
-    Friend WithEvents EditPopisZavady As ObneDor.Fw.Win.bMemoEdit
-    Friend WithEvents LayoutPopisZavady As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutSatvPriPreberani As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutPopisPrac As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutPrislusenstvo As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents EditPrijatePotvrdenie As ObneDor.Fw.Win.bMemoEdit
-    Friend WithEvents EditDatumPredaja As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents tabPolozky As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents BCalcEditStavTacho As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents UPanelOsoba1 As uPanelOsoba
-    Friend WithEvents EditDatumOznamene As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BCalcEditPrijataZaloha As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BSpinEditPocetDni As ObneDor.Fw.Win.bSpinEdit
-    Friend WithEvents BCheckEditUzavrete As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BLayoutControlItemUzavrete As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLookUpStav2 As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BCheckedComboBoxSleduju As ObneDor.Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents tabPolOPF As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabPE As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabVI As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabPI As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabOV As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabCP As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents BGridLookUpEditZiskalOsoba As ObneDor.Fw.Win.bSearchLookUpEditLinq
-    Friend WithEvents BTextEditMiesto As bTextEdit
-    Friend WithEvents BCalcEditDobaSplatnosti As ObneDor.Fw.Win.bCalcEdit
 
     ''' <summary>
     ''' Hands the form's own controls to the base-class fields, so the shared case-editing logic
