@@ -50,7 +50,7 @@ Partial Public Class EditPraca
         ' once both have run.
         oPomocnyObjekt = EditObject
         ' The bar colour is set last, after all initialization has run.
-        Me.BarBackgroundColor = Konstanty.BackColorPraca
+        Me.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPraca
     End Sub
 
     Private ReadOnly Property EditObjectPraca As tPraca

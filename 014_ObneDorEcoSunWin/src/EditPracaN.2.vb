@@ -41,7 +41,7 @@ Partial Public Class EditPracaN
             If EDP.FormParam.PomParam = "ZENRILIO" Then zenrilio = True
         End If
         oPomocnyObjekt = CType(EditObject, tPraca)
-        BarBackgroundColor = Konstanty.BackColorPraca
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPraca
     End Sub
 
 

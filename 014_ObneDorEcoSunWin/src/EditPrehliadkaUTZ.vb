@@ -50,7 +50,7 @@ Public Class EditPrehliadkaUTZ : Inherits _frmEditDetail
             InitProperties()
             InitLicense()
         End If
-        BarBackgroundColor = Konstanty.BackColorPrehliadka
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPrehliadka
     End Sub
 
 
@@ -83,7 +83,7 @@ Public Class EditPrehliadkaUTZ : Inherits _frmEditDetail
         BindXpoCheckEdit(BCheckEditVyhovuje, "VyhovujePrevadzke")
         BindXpoCheckEdit(BCheckEditVyradene, "Vyradene")
         BindXpoTextEdit(BTextEditPopisStavu, "PopisStavu")
-        BCheckEditDokoncena.Text = Konstanty.STR_PopisAktivityPrehliadkyUtz
+        BCheckEditDokoncena.Text = EcoSun.Data.Konstanty.STR_PopisAktivityPrehliadkyUtz
 
         NastavDokoncenie()
         OznaceniePrehliadky()
@@ -133,7 +133,7 @@ Public Class EditPrehliadkaUTZ : Inherits _frmEditDetail
     End Sub
 
     Private Sub NaplnPoliaUlohy()
-        CType(EditObjectPrehliadka, tUloha).PlanAktivita = DatoveFunkcieEcosun.GetTypAktivityByNazov(Konstanty.STR_TypUlohyPrehliadkyUtz, EditUnitOfWork, True)
+        CType(EditObjectPrehliadka, tUloha).PlanAktivita = DatoveFunkcieEcosun.GetTypAktivityByNazov(EcoSun.Data.Konstanty.STR_TypUlohyPrehliadkyUtz, EditUnitOfWork, True)
         CType(EditObjectPrehliadka, tUloha).Zadanie = GetTitle()
         CType(EditObjectPrehliadka, tUloha).PopisUlohy = EditObjectPrehliadka.PopisPrehliadky
     End Sub
@@ -312,7 +312,7 @@ Public Class EditPrehliadkaUTZ : Inherits _frmEditDetail
         'Ak je poslednou vykonanou prehliadkou vyradenie zariadenia z prevadzky
         If EditObjectPrehliadka.Dokoncene = True Then
             If EditObjectPrehliadka.Vyradene = True Then
-                Zariadenie.Stav = DatoveFunkcieEcosun.GetStavZariadeniaByNazov(Konstanty.STR_ZariadenieVyradeneZPrevadzky, EditUnitOfWork, True)
+                Zariadenie.Stav = DatoveFunkcieEcosun.GetStavZariadeniaByNazov(EcoSun.Data.Konstanty.STR_ZariadenieVyradeneZPrevadzky, EditUnitOfWork, True)
                 Zariadenie.SetMemberValue("VyhovujePrevadzke", False)
                 ' The decommission date is the day of saving, not the inspection's Datum.
                 Zariadenie.DatumVyradenia = Today

@@ -88,13 +88,13 @@ Partial Public Class EditPrevadzka
 
   Public Sub LoadInitControls()
 
-    LayoutControlGroupProdukty.Text = Konstanty.STR_Zariadenia
+    LayoutControlGroupProdukty.Text = EcoSun.Data.Konstanty.STR_Zariadenia
     ' Captions are replaced only in the Pravnik or Welnedor editions. Every other edition keeps
     ' the designer texts.
     If CType(AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.Pravnik Or (CType(AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.Welnedor) Then
-      LayoutControlGroup7.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlGroup7.Text, Konstanty.STR_Spisy)
-      LayoutControlItem3.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem3.Text, Konstanty.STR_Klient)
-      GroupOsoby.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(GroupOsoby.Text, Konstanty.STR_Kontakty)
+      LayoutControlGroup7.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlGroup7.Text, EcoSun.Data.Konstanty.STR_Spisy)
+      LayoutControlItem3.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem3.Text, EcoSun.Data.Konstanty.STR_Klient)
+      GroupOsoby.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(GroupOsoby.Text, EcoSun.Data.Konstanty.STR_Kontakty)
     End If
 
     ' Gives the ID field the initial focus.

@@ -75,7 +75,7 @@ Partial Public Class EditPrevadzkaN
         End If
         ' This runs in design mode too, and points at the edited branch, not at EDP.PomocnyObjekt.
         oPomocnyObjekt = CType(EditObject, tPrevadzka)
-        BarBackgroundColor = Konstanty.BackColorPrevadzky
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPrevadzky
     End Sub
 
     'Pomocny objekt je vzdy prevadazka pri editacii prevadzky.

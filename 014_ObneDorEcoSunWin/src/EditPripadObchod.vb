@@ -21,7 +21,7 @@ Partial Public Class EditPripadObchod
         InitProperties()
         InitBaseControls()
         ' The sales colour is set last, after the base controls are initialised.
-        BarBackgroundColor = Konstanty.BackColorPripadObchod
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadObchod
     End Sub
 
     ''' <summary>

@@ -17,7 +17,7 @@ Partial Public Class EditPripadSchvalovanie
         ' Runs only after the p-properties below are assigned, so the base works with this form's
         ' controls.
         InitBaseControls()
-        BarBackgroundColor = Konstanty.BackColorPripadSchvalovanie
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadSchvalovanie
     End Sub
 
     Private Sub InitProperties()

@@ -23,7 +23,7 @@ Partial Public Class EditPripadZakazka
         InitProperties()
         InitBaseControls()
 
-        Me.BarBackgroundColor = Konstanty.BackColorPripadZakazka
+        Me.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadZakazka
     End Sub
 
     ''' <summary>

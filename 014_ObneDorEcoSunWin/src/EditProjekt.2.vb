@@ -61,12 +61,12 @@ Partial Public Class EditProjekt
 
         ' Toolbar colour follows the case type. Any type not listed keeps the base form's colour.
         Select Case (EditObjectProjekt.Typ)
-            Case Data.eTypPripadu.Obchod : MyBase.BarBackgroundColor = Konstanty.BackColorPripadObchod
-            Case Data.eTypPripadu.Projekt : MyBase.BarBackgroundColor = Konstanty.BackColorPripadProjekt
-            Case Data.eTypPripadu.Servis : MyBase.BarBackgroundColor = Konstanty.BackColorPripadServis
-            Case Data.eTypPripadu.Schvalovanie : MyBase.BarBackgroundColor = Konstanty.BackColorPripadSchvalovanie
-            Case Data.eTypPripadu.Zakazka : MyBase.BarBackgroundColor = Konstanty.BackColorPripadZakazka
-            Case Data.eTypPripadu.Reklamacia : MyBase.BarBackgroundColor = Konstanty.BackColorPripadReklamacia
+            Case Data.eTypPripadu.Obchod : MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadObchod
+            Case Data.eTypPripadu.Projekt : MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadProjekt
+            Case Data.eTypPripadu.Servis : MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadServis
+            Case Data.eTypPripadu.Schvalovanie : MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadSchvalovanie
+            Case Data.eTypPripadu.Zakazka : MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadZakazka
+            Case Data.eTypPripadu.Reklamacia : MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadReklamacia
         End Select
 
 

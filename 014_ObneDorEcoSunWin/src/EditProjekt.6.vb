@@ -17,7 +17,7 @@ Partial Public Class EditProjekt
     Private Sub EditProjekt_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If Not Systemove.IsDesignMode Then
             'tu dat nastavenia, ktore sa budu dat spracovat iba jeden krat
-            LayoutControlGroup8.Text = Konstanty.STR_Zariadenia
+            LayoutControlGroup8.Text = EcoSun.Data.Konstanty.STR_Zariadenia
             ' Numbering applies only to an inserted record made as a new copy. The assignments run
             ' in order and the last matching one wins. Welnedor and Brarotor replace the AutoCislo
             ' value with the next number under the current year followed by a dash.
@@ -230,10 +230,10 @@ Partial Public Class EditProjekt
 
         If AplikaciaData.SpolocneAppData.Pravnik Or AplikaciaData.SpolocneAppData.Welnedor Then
             LayoutControlGroup7.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlGroup7.Text, My.Resources.Pod_Spisy)
-            LayoutControlItem1.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem1.Text, Konstanty.STR_CisloSpisu)
+            LayoutControlItem1.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem1.Text, EcoSun.Data.Konstanty.STR_CisloSpisu)
             LayoutControlItemPopis.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlItemPopis.Text, My.Resources.Popis_spisu)
             LayoutControlItem12.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem12.Text, My.Resources.Stav_spisu)
-            LayoutControlItemOrganizacia.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlItemOrganizacia.Text, Konstanty.STR_Klient)
+            LayoutControlItemOrganizacia.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlItemOrganizacia.Text, EcoSun.Data.Konstanty.STR_Klient)
             LayoutControlItem13.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem13.Text, My.Resources.Nadr_spis)
             LayoutControlItemSchvalovatel.Text = My.Resources.Supervízor
             LayoutControlItemSchvalovatel.CustomizationFormText = My.Resources.Supervízor

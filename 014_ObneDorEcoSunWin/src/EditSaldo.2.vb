@@ -16,7 +16,7 @@ Partial Public Class EditSaldo
 
         Inicializuj()
 
-        BarBackgroundColor = Konstanty.BackColorSaldo
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorSaldo
     End Sub
 
     Private Sub Inicializuj()

@@ -65,7 +65,7 @@ Public Class EditSaldoPredpis
         ' Must run after InitializeComponent because it sets the controls.
         inicializuj()
 
-        Me.BarBackgroundColor = Konstanty.BackColorSaldo
+        Me.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorSaldo
 
     End Sub
 

@@ -109,7 +109,7 @@ Partial Public Class EditSaldoUhrada
         MyBase.New(lEDP)
         InitializeComponent()
         Inicializuj()
-        BarBackgroundColor = Konstanty.BackColorSaldo
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorSaldo
     End Sub
     ''' <summary>
     ''' Ak nie je zadané automatické prepočítavanie kurzu podľa Ciastok v MENÁCH príslušnej pokladne

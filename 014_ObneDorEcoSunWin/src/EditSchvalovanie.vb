@@ -619,7 +619,7 @@ Public Class EditSchvalovanie
                 If tmpUloha.PredpisUloha IsNot Nothing Then
                     ' Option Compare Text makes this name match case-insensitive. PlanAktivita
                     ' must be set on every template-based task.
-                    If tmpUloha.PlanAktivita.Nazov = Konstanty.STR_TypUlohyFinalneSchvalovanie Then
+                    If tmpUloha.PlanAktivita.Nazov = EcoSun.Data.Konstanty.STR_TypUlohyFinalneSchvalovanie Then
                         sheet(i, 14).Value = tmpUloha.Zodpovedny.LoginMeno
                         sheet(i, 15).Value = tmpUloha.LogDatumVytvorenia.ToString("dd.MM.yyyy")
                         ' Comparing a Date to Nothing tests for Date.MinValue, so an unset date

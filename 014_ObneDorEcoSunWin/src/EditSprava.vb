@@ -138,7 +138,7 @@ Public Class EditSprava
         End If
 
         If AplikaciaData.SpolocneAppData.Pravnik Or AplikaciaData.SpolocneAppData.Bukna Then
-            LayoutControlItem8.Text = AplikaciaData.DajTextPravnik(LayoutControlItem8.Text, Konstanty.STR_Spis)
+            LayoutControlItem8.Text = AplikaciaData.DajTextPravnik(LayoutControlItem8.Text, EcoSun.Data.Konstanty.STR_Spis)
         End If
     End Sub
 

@@ -116,7 +116,7 @@ Public Class EditSuvisiacaOrganizacia3
     Private Sub EditSuvisiacaOrganizacia3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If Not Systemove.IsDesignMode Then
             If AplikaciaData.SpolocneAppData.Pravnik Or AplikaciaData.SpolocneAppData.Bukna Then
-                LayoutControlItem1.Text = AplikaciaData.DajTextPravnik(LayoutControlItem1.Text, Konstanty.STR_Klient)
+                LayoutControlItem1.Text = AplikaciaData.DajTextPravnik(LayoutControlItem1.Text, EcoSun.Data.Konstanty.STR_Klient)
                 LayoutControlItem4.Visibility = Utils.LayoutVisibility.Always
             End If
         End If

@@ -77,7 +77,7 @@ Public Class EditSuvisiacaOrganizaciaOstatne : Inherits Fw.Win._frmEditDetail
     Private Sub EditSuvisiacaOrganizacia3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If Not Systemove.IsDesignMode Then
             If CType(AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.Pravnik Or CType(AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.Bukna Then
-                LayoutControlItem1.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem1.Text, Konstanty.STR_Klient)
+                LayoutControlItem1.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem1.Text, EcoSun.Data.Konstanty.STR_Klient)
                 LayoutControlItem4.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             End If
         End If
