@@ -168,7 +168,7 @@ Partial Class _bxtraFormRozlozenie
     Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
     Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
     Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents BarButtonItemUloz As DevExpress.XtraBars.BarButtonItem
+    Public WithEvents BarButtonItemUloz As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItemZavri As DevExpress.XtraBars.BarButtonItem
     Public WithEvents BarManagerEdit As bBarManager
     Friend WithEvents RepositoryItemGridLookUpEdit1View As DevExpress.XtraGrid.Views.Grid.GridView

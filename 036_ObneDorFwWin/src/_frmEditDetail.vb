@@ -180,25 +180,20 @@ Public Class _frmEditDetail
     End Sub
 
     Private Sub BarButtonItemUloz_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemUloz.ItemClick
-        Save(SavedType.SaveOnly)
+        BarKlikUloz()
     End Sub
 
     Private Sub BarButtonItemUlozZavri_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemUlozZavri.ItemClick
-        Save(SavedType.SaveAndClose)
+        BarKlikUlozZavri()
     End Sub
 
     Private Sub BarButtonItemZavri_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemZavri.ItemClick
-        Zrus()
+        BarKlikZavri()
     End Sub
 
     ''' <summary>Saves and opens a new record of the same kind from the grid.</summary>
     Private Sub BarButtonItemNovy_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemNovy.ItemClick
-        If Uloz(SavedType.SaveAndNew) Then
-            Dim panel = PanelGridParent
-            DialogResult = DialogResult.OK
-            Close()
-            panel?.EditacnyFormularSpust(EditMod.Novy)
-        End If
+        BarKlikNovy()
     End Sub
 
     ''' <summary>The edited object.</summary>
@@ -267,6 +262,9 @@ Public Class _frmEditDetail
     End Function
 
     Private Sub _frmEditDetail_Load(sender As Object, e As EventArgs) Handles Me.Load
+        PoInitEditObject()
+        NastavOpravneniaOpravaNovy()
+        If _editMod = EditMod.Prezeranie Then _readOnly = True
         InitPanels()
         FormLoad()
         If _readOnly Then ZakazOpravuNovy(False, False)
@@ -297,21 +295,23 @@ Public Class _frmEditDetail
         Dim zrusit As Boolean = False
         RaiseEvent BeforeEditObjectSave(zrusit)
         If zrusit Then Return False
-        If _editObject IsNot Nothing AndAlso Not ValidaciaEditObjektu(_editObject) Then Return False
+        If _editObject IsNot Nothing AndAlso Not NerobValidaciu AndAlso Not ValidaciaEditObjektu(_editObject) Then Return False
         _editObject?.Save()
         ' A new record of an edited object's child grid (ChildEdit) joins that object's collection; the owner's form stores it.
         If _editMod = EditMod.Novy AndAlso EDP?.PanelGrid?.Rezim = ePanelRezim.ChildEdit AndAlso Not String.IsNullOrEmpty(EDP.DetailMember) Then
             Dim kolekcia = TryCast(TryCast(EDP.ParentObject, XPObjectObneDor)?.GetMemberValue(EDP.DetailMember), IList)
             If kolekcia IsNot Nothing AndAlso Not kolekcia.Contains(_editObject) Then kolekcia.Add(_editObject)
         End If
-        If EDP Is Nothing OrElse EDP.Commit Then _uow?.CommitChanges()
+        EditObjektCommited = (EDP Is Nothing OrElse EDP.Commit) AndAlso _uow IsNot Nothing
+        If EditObjektCommited Then _uow.CommitChanges()
+        SaveStatus = eSaveStatus.Saved
         RaiseEvent AfterSave()
         ' The grid the form was opened from hears of the stored record (its hooks) and shows it.
         Dim panel = PanelGridParent
         If panel IsNot Nothing Then
             If _editMod = EditMod.Novy Then panel.UdalostUlozeniaNovyZaznam(_editObject)
             panel.VyvolajZmenaGriduZEditFormu(Me, _editObject, EDP.Commit, eSaveStatus.Saved)
-            If EDP.Commit Then panel.RefreshGrid()
+            If EDP.Commit AndAlso TrebaRefreshGridu Then panel.RefreshGrid()
         End If
         Return True
     End Function
@@ -382,7 +382,7 @@ Public Class _frmEditDetail
 
     ''' <summary>Binds a lookup: its rows come from zdrojDat (a collection), its shown text from zobrazit; a member
     ''' ending in "!" holds the chosen row itself.</summary>
-    Public Sub BindXpoLookup(ByVal ctrl As LookUpEditBase, ByVal zobrazit As String, ByVal zdrojDat As Object, ByVal vlastnost As String, ByVal stlpce As String())
+    Public Sub BindXpoLookup(ByVal ctrl As LookUpEditBase, ByVal zobrazit As String, ByVal zdrojDat As Object, ByVal vlastnost As String, ByVal ParamArray stlpce As String())
         If zdrojDat IsNot Nothing Then ctrl.Properties.DataSource = zdrojDat
         ctrl.Properties.DisplayMember = zobrazit
         ctrl.Properties.ValueMember = If(vlastnost.EndsWith("!"), "", zobrazit)
