@@ -83,13 +83,7 @@ Public Class _frmEditDetail
                 _editObject = CType(Activator.CreateInstance(EDP.EditObject.GetType(), New Object() {_uow}), XPObjectObneDor)
                 KopirujHodnoty(CType(_uow.GetObjectByKey(EDP.EditObject.GetType(), EDP.EditObject.Session.GetKeyValue(EDP.EditObject)), XPObjectObneDor), _editObject)
             Case Else
-                If EDP.EditObject IsNot Nothing Then
-                    If EDP.EditObject.Session Is _uow Then
-                        _editObject = CType(EDP.EditObject, XPObjectObneDor)
-                    Else
-                        _editObject = CType(_uow.GetObjectByKey(EDP.EditObject.GetType(), EDP.EditObject.Session.GetKeyValue(EDP.EditObject)), XPObjectObneDor)
-                    End If
-                End If
+                InitOprava(EDP)
         End Select
         _readOnly = (_editMod = EditMod.Prezeranie)
         VytvorTlacidla()
@@ -166,7 +160,7 @@ Public Class _frmEditDetail
     ''' its changes to the form's own code.</summary>
     Private Sub _frmEditDetail_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If DialogResult = DialogResult.OK OrElse SkonciBezZmien OrElse _uow Is Nothing OrElse Not (EDP Is Nothing OrElse EDP.Commit) Then Return
-        If Not _readOnly AndAlso (_uow.GetObjectsToSave().Count > 0 OrElse _uow.GetObjectsToDelete().Count > 0) Then
+        If Not _readOnly AndAlso (EditObjectMaZmenyPoShown OrElse _uow.GetObjectsToSave().Count > 0 OrElse _uow.GetObjectsToDelete().Count > 0) Then
             Select Case XtraMessageBox.Show(My.Resources.Chcete_uložiť_zmeny, My.Resources.Otázka, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                 Case DialogResult.Yes
                     If Uloz(SavedType.SaveAndClose) Then DialogResult = DialogResult.OK Else e.Cancel = True
@@ -295,7 +289,7 @@ Public Class _frmEditDetail
         Dim zrusit As Boolean = False
         RaiseEvent BeforeEditObjectSave(zrusit)
         If zrusit Then Return False
-        If _editObject IsNot Nothing AndAlso Not NerobValidaciu AndAlso Not ValidaciaEditObjektu(_editObject) Then Return False
+        If Not ValidaciaDat() Then Return False
         _editObject?.Save()
         ' A new record of an edited object's child grid (ChildEdit) joins that object's collection; the owner's form stores it.
         If _editMod = EditMod.Novy AndAlso EDP?.PanelGrid?.Rezim = ePanelRezim.ChildEdit AndAlso Not String.IsNullOrEmpty(EDP.DetailMember) Then
