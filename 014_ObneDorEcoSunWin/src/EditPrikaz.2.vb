@@ -416,4 +416,82 @@ Partial Public Class EditPrikaz
         Return VytvorXmlPreHromadnuPlatbu(prikazHB, prikaz, polozky, False)
     End Function
 
+    ' Handlers of the form's buttons, check boxes and events (the designer names them; nothing joined them).
+
+    ''' <summary>The SEPA cumulation choice is remembered for the next order.</summary>
+    Private Sub BCheckEditKumulovatSEPA_CheckedChanged(sender As Object, e As EventArgs) Handles BCheckEditKumulovatSEPA.CheckedChanged
+        If UzNabehol Then BCheckEditKumulovatSEPA.HodnotaUloz()
+    End Sub
+
+    ''' <summary>The QR print choice is remembered for the next order.</summary>
+    Private Sub BCheckEditTlacQR_CheckedChanged(sender As Object, e As EventArgs) Handles BCheckEditTlacQR.CheckedChanged
+        If UzNabehol Then BCheckEditTlacQR.HodnotaUloz()
+    End Sub
+
+    ''' <summary>A layout saved under another layout version is replaced by the default.</summary>
+    Private Sub BLayoutControl1_LayoutUpgrade(sender As Object, e As DevExpress.Utils.LayoutUpgradeEventArgs) Handles BLayoutControl1.LayoutUpgrade
+        If e.PreviousVersion <> BLayoutControl1.LayoutVersion Then BLayoutControl1.RestoreDefaultLayout()
+    End Sub
+
+    ''' <summary>Print: the bank's print form of the order (stamps the print time).</summary>
+    Private Sub BSimpleButton7_Click(sender As Object, e As EventArgs) Handles BSimpleButton7.Click
+        GenerujTLA(0, False, True)
+    End Sub
+
+    ''' <summary>The print menu: the bank's SEPA print form.</summary>
+    Private Sub BarButtonItem1_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick
+        GenerujTLA(1, False, True)
+    End Sub
+
+    ''' <summary>The print menu: the universal print form (no bank-specific form needed).</summary>
+    Private Sub BarButtonItem2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
+        GenerujTLA(1, False, True, True)
+    End Sub
+
+    ''' <summary>Generates the order's SEPA XML file for the bank (payments or, for a collection order, direct debits).</summary>
+    Private Sub BSimpleButtonGenerujXML_Click(sender As Object, e As EventArgs) Handles BSimpleButtonGenerujXML.Click
+        Dim zmaz As Boolean = False
+        If EditPrikazHlaHB.GenerovaneOK Then
+            If Not ChcteZnova(True) Then Return
+            zmaz = True
+        End If
+        EditPrikazHlaHB.MalChyby = False
+        If preverGenerovanie(0) Then
+            Dim prikaz As New PrikazHB(EditPrikazHlaHB, EditPrikazHlaHB.XTypHB, EditCollection, AplikaciaWin)
+            prikaz.generujHBSuborSEPAUhrada(False, zmaz, CheckEditKumulovatSepa, False, EditPrikazHlaHB.InkasnyPrikaz, BCheckEditOkamzitaPlatbaInstant.Checked)
+            EditPrikazHlaHB.DatumGener = Now
+        End If
+        CType(EditPrikazHlaHB.Session, UnitOfWorkEcoSun).CommitChanges()
+        Ukoncovanie = eUkoncovanie.eUloz
+    End Sub
+
+    ''' <summary>Sends the order's payments to the bank through its API (Tatra banka) as one batch.</summary>
+    Private Async Sub BSimpleButtonOdoslatCezAPI_Click(sender As Object, e As EventArgs) Handles BSimpleButtonOdoslatCezAPI.Click
+        If Not preverGenerovanie(0) Then Return
+        Dim prikaz As New PrikazHB(EditPrikazHlaHB, EditPrikazHlaHB.XTypHB, EditCollection, AplikaciaWin)
+        If Await UhradSepaCezApiHromadne(prikaz, EditPrikazHlaHB, EditPrikazHlaHB.Polozky, BCheckEditOkamzitaPlatbaInstant.Checked) Then
+            EditPrikazHlaHB.GenerovaneOK = True
+            EditPrikazHlaHB.DatumGener = Now
+            CType(EditPrikazHlaHB.Session, UnitOfWorkEcoSun).CommitChanges()
+            Ukoncovanie = eUkoncovanie.eUloz
+        End If
+    End Sub
+
+    ''' <summary>Before a save the description keeps only the characters a bank file allows (NepovoleneZnaky).</summary>
+    Private Sub EditPrikaz_BeforeEditObjectSave(ByRef zrusit As Boolean) Handles Me.BeforeEditObjectSave
+        If Not String.IsNullOrEmpty(EditPrikazHlaHB.Popis) Then
+            EditPrikazHlaHB.Popis = System.Text.RegularExpressions.Regex.Replace(EditPrikazHlaHB.Popis, NepovoleneZnaky, "")
+        End If
+    End Sub
+
+    ''' <summary>An order that generating or printing has already stored closes without asking to save.</summary>
+    Private Sub EditPrikaz_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
+        If Ukoncovanie = eUkoncovanie.eUloz Then SkonciBezZmien = True
+    End Sub
+
+    ''' <summary>Once the form is shown, the order's changes are counted (what the set-up wrote is no change).</summary>
+    Private Sub EditPrikaz_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        If EditPrikazHlaHB IsNot Nothing Then EditPrikazHlaHB.PocitatZmenyPoShown = True
+    End Sub
+
 End Class

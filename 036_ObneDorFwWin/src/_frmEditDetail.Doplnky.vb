@@ -77,4 +77,7 @@ Partial Public Class _frmEditDetail
             Return If(_editObject?.MaZmenyPoShown, False)
         End Get
     End Property
+
+    ''' <summary>How the form ends: a form that already stored its record itself (eUloz) closes without asking again.</summary>
+    Public Property Ukoncovanie As eUkoncovanie = eUkoncovanie.Otazka
 End Class
