@@ -40,7 +40,28 @@ namespace DevExpress.XtraScheduler
     public partial class TimeRuler { public string TimeZoneId { get; set; } public bool UseClientTimeZone { get; set; } = true; public string Caption { get; set; } public bool Visible { get; set; } = true; }
     public partial class TimeRulerCollection : Collection<TimeRuler> { }
 
-    public partial class Resource
+    /// <summary>What appointments and resources share: the record they were read from and their custom fields.</summary>
+    public partial class PersistentObject
+    {
+        internal object Source;
+        public object GetSourceObject(ISchedulerStorageBase storage) => Source;
+        public CustomFieldCollection CustomFields { get; } = new CustomFieldCollection();
+        public bool IsDisposed { get; internal set; }
+    }
+    /// <summary>Named values of an object; an unknown name reads as Nothing.</summary>
+    public partial class CustomFieldCollection : IEnumerable<KeyValuePair<string, object>>
+    {
+        readonly Dictionary<string, object> values = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
+        public object this[string name] { get => name != null && values.TryGetValue(name, out var v) ? v : null; set => values[name] = value; }
+        public int Count => values.Count;
+        public bool ContainsKey(string name) => values.ContainsKey(name);
+        public void Add(string name, object value) => values[name] = value;
+        public void Clear() => values.Clear();
+        public IEnumerator<KeyValuePair<string, object>> GetEnumerator() => values.GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => values.GetEnumerator();
+    }
+
+    public partial class Resource : PersistentObject
     {
         public Resource() { }
         public Resource(object id, string caption) { Id = id; Caption = caption; }
@@ -49,18 +70,18 @@ namespace DevExpress.XtraScheduler
         public Color Color { get; set; }
         public object ParentId { get; set; }
         public bool Visible { get; set; } = true;
-        internal object Source;
-        public object GetSourceObject(ISchedulerStorageBase storage) => Source;
     }
     public partial class ResourceEmpty { public static readonly Resource Resource = new Resource(null, "(Any)"); public static object Id => null; }
 
-    public partial class Appointment
+    public partial class Appointment : PersistentObject
     {
         public Appointment() { }
         public Appointment(AppointmentType type) { Type = type; }
         public Appointment(DateTime start, DateTime end, string subject) { Start = start; End = end; Subject = subject; }
         public object Id { get; set; }
-        public AppointmentType Type { get; set; }
+        AppointmentType type;
+        /// <summary>A pattern carries its recurrence; any other type has none.</summary>
+        public AppointmentType Type { get => type; set { type = value; if (value == AppointmentType.Pattern) { if (RecurrenceInfo == null) RecurrenceInfo = new RecurrenceInfo(Start); } else if (value == AppointmentType.Normal) RecurrenceInfo = null; } }
         public DateTime Start { get; set; }
         public DateTime End { get; set; }
         public TimeSpan Duration { get => End - Start; set => End = Start + value; }
@@ -71,11 +92,7 @@ namespace DevExpress.XtraScheduler
         public object LabelKey { get; set; }
         public object StatusKey { get; set; }
         public object ResourceId { get; set; } = ResourceEmpty.Id;
-        public bool HasReminder { get; set; }
-        public string RecurrenceInfo { get; set; }
-        public Dictionary<string, object> CustomFields { get; } = new Dictionary<string, object>();
-        internal object Source;
-        public object GetSourceObject(ISchedulerStorageBase storage) => Source;
+        public RecurrenceInfo RecurrenceInfo { get; set; }
         public bool IsRecurring => Type != AppointmentType.Normal;
     }
 
@@ -86,6 +103,8 @@ namespace DevExpress.XtraScheduler
         public string Status { get; set; } public string ResourceId { get; set; } public string RecurrenceInfo { get; set; } public string Type { get; set; }
         public string ReminderInfo { get; set; } public string Id { get; set; } public string Caption { get; set; } public string Color { get; set; } public string ParentId { get; set; }
     }
+    public partial class AppointmentMappingInfo : MappingInfo { }
+    public partial class ResourceMappingInfo : MappingInfo { }
 
     public interface ISchedulerStorageBase { }
 
@@ -96,8 +115,8 @@ namespace DevExpress.XtraScheduler
     }
     public partial class PersistentObjectCancelEventArgs : CancelEventArgs
     {
-        public PersistentObjectCancelEventArgs(object o) { Object = o as Appointment; PersistentObject = o; }
-        public Appointment Object { get; }
+        public PersistentObjectCancelEventArgs(object o) { Object = o as PersistentObject; PersistentObject = o; }
+        public PersistentObject Object { get; }
         public object PersistentObject { get; }
     }
     public delegate void PersistentObjectsEventHandler(object sender, PersistentObjectsEventArgs e);
@@ -106,89 +125,144 @@ namespace DevExpress.XtraScheduler
     /// <summary>Objects of one kind: kept in the storage's list, or read from the records of DataSource through Mappings.</summary>
     public partial class PersistentObjectStorage<T> : IEnumerable<T> where T : class
     {
-        protected readonly List<T> items = new List<T>();
+        protected readonly List<T> objects = new List<T>();
         object dataSource;
-        public MappingInfo Mappings { get; } = new MappingInfo();
+        MappingInfo mappings;
+        protected virtual MappingInfo CreateMappings() => new MappingInfo();
+        public MappingInfo Mappings => mappings ?? (mappings = CreateMappings());
         public object DataSource { get => dataSource; set { dataSource = value; Load(); } }
-        public int Count => items.Count;
-        public T this[int i] => items[i];
-        public IEnumerator<T> GetEnumerator() => items.GetEnumerator();
-        IEnumerator IEnumerable.GetEnumerator() => items.GetEnumerator();
-        internal Action<IList> Inserted, Deleted;
-        internal Func<T, bool> Deleting;
+        /// <summary>The objects the storage holds (after filtering nothing out).</summary>
+        public List<T> Items => objects;
+        public int Count => objects.Count;
+        public T this[int i] => objects[i];
+        public IEnumerator<T> GetEnumerator() => objects.GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => objects.GetEnumerator();
+        internal Action<IList> Inserted, Deleted, Loaded;
+        internal Func<T, bool> Deleting, Inserting;
         /// <summary>Adds the object; with a bound list that can make records, a new record gets its mapped values.</summary>
         public void Add(T item)
         {
+            if (Inserting != null && !Inserting(item)) return;
             if (dataSource is IBindingList bl && bl.AllowNew) { var rec = bl.AddNew(); ToRecord(item, rec); (rec as IEditableObject)?.EndEdit(); }
-            items.Add(item); Inserted?.Invoke(new List<T> { item });
+            objects.Add(item); Attach(item); Inserted?.Invoke(new List<T> { item });
         }
+        internal virtual void Attach(T item) { }
         protected virtual void ToRecord(T item, object record) { }
         protected static void Set(object rec, string member, object value)
         {
-            if (rec == null || string.IsNullOrEmpty(member)) return;
+            if (rec == null || string.IsNullOrEmpty(member) || member.Contains("!") || member.Contains(".")) return;
             var p = TypeDescriptor.GetProperties(rec).Find(member, true);
-            if (p != null && !p.IsReadOnly) p.SetValue(rec, value ?? (p.PropertyType.IsValueType ? Activator.CreateInstance(p.PropertyType) : null));
+            if (p == null || p.IsReadOnly) return;
+            var t = Nullable.GetUnderlyingType(p.PropertyType) ?? p.PropertyType;
+            if (value != null && !t.IsInstanceOfType(value))
+            {
+                if (t.IsEnum) value = Enum.ToObject(t, Convert.ToInt32(value));
+                else if (value is IConvertible && typeof(IConvertible).IsAssignableFrom(t)) value = Convert.ChangeType(value, t);
+                else if (!t.IsValueType) { var o = FindRecord(rec, t, value); if (o == null) return; value = o; }
+                else return;
+            }
+            p.SetValue(rec, value ?? (p.PropertyType.IsValueType && Nullable.GetUnderlyingType(p.PropertyType) == null ? Activator.CreateInstance(p.PropertyType) : null));
         }
-        public void AddRange(IEnumerable<T> range) { var l = range.ToList(); items.AddRange(l); Inserted?.Invoke(l); }
+        /// <summary>A persistent object of type t with key value key, from the record's session.</summary>
+        static object FindRecord(object rec, Type t, object key)
+        {
+            var session = rec is DevExpress.Xpo.PersistentBase pb ? pb.Session : null;
+            return session?.GetObjectByKey(t, key);
+        }
+        public void AddRange(IEnumerable<T> range) { foreach (var i in range.ToList()) Add(i); }
         public bool Remove(T item)
         {
             if (Deleting != null && !Deleting(item)) return false;
-            if (!items.Remove(item)) return false;
+            if (!objects.Remove(item)) return false;
             if (dataSource is IList list) { var src = Source(item); if (src != null && list.Contains(src)) list.Remove(src); }
             Deleted?.Invoke(new List<T> { item });
             return true;
         }
-        public void Clear() => items.Clear();
+        public void Clear() => objects.Clear();
         protected virtual object Source(T item) => null;
         protected virtual T FromRecord(object record) => null;
+        /// <summary>The value of a mapped member: a property, a path "A.B", or "A!Key" (the key of the object in A).</summary>
         protected static object Get(object rec, string member)
         {
             if (rec == null || string.IsNullOrEmpty(member)) return null;
-            var p = TypeDescriptor.GetProperties(rec).Find(member, true);
-            var v = p?.GetValue(rec);
-            return v is DBNull ? null : v;
+            bool key = member.EndsWith("!Key", StringComparison.OrdinalIgnoreCase) || member.EndsWith("!", StringComparison.Ordinal);
+            if (key) member = member.Substring(0, member.IndexOf('!'));
+            object v = rec;
+            foreach (var part in member.Split('.'))
+            {
+                if (v == null) return null;
+                var p = TypeDescriptor.GetProperties(v).Find(part, true);
+                v = p?.GetValue(v);
+                if (v is DBNull) return null;
+            }
+            if (key && v != null) v = DevExpress.Xpo.Helpers.PersistentKeyHelper.TryGetKey(v) ?? v;
+            return v;
         }
         /// <summary>Reads the objects anew from the records of DataSource.</summary>
         public void Load()
         {
             if (dataSource == null) return;
-            items.Clear();
+            objects.Clear();
             IEnumerable rows = dataSource is System.Data.DataTable t ? t.DefaultView : dataSource is IListSource ls ? ls.GetList() : dataSource as IEnumerable;
-            if (rows != null) foreach (var r in rows) { var o = FromRecord(r); if (o != null) items.Add(o); }
+            if (rows != null) foreach (var r in rows) { var o = FromRecord(r); if (o != null) { objects.Add(o); Attach(o); } }
+            Loaded?.Invoke(objects);
         }
     }
     public partial class AppointmentStorage : PersistentObjectStorage<Appointment>
     {
-        public Appointment CreateAppointment(AppointmentType type) => new Appointment(type);
-        public List<Appointment> GetAppointments(TimeInterval interval) => items.Where(a => new TimeInterval(a.Start, a.End).IntersectsWith(interval)).ToList();
+        protected override MappingInfo CreateMappings() => new AppointmentMappingInfo();
+        public new AppointmentMappingInfo Mappings => (AppointmentMappingInfo)base.Mappings;
+        public Appointment CreateAppointment(AppointmentType type) => new Internal.Implementations.AppointmentInstance(type) { Storage = this };
+        public List<Appointment> GetAppointments(TimeInterval interval) => objects.Where(a => new TimeInterval(a.Start, a.End).IntersectsWith(interval)).ToList();
         protected override object Source(Appointment a) => a.Source;
+        internal override void Attach(Appointment a) { a.Storage = this; }
+        /// <summary>Writes the appointment's values into its record (after an edit).</summary>
+        internal void WriteBack(Appointment a) { if (a.Source != null) ToRecord(a, a.Source); }
         protected override void ToRecord(Appointment a, object r)
         {
             a.Source = r;
             Set(r, Mappings.Start, a.Start); Set(r, Mappings.End, a.End); Set(r, Mappings.Subject, a.Subject); Set(r, Mappings.Description, a.Description);
             Set(r, Mappings.Location, a.Location); Set(r, Mappings.AllDay, a.AllDay);
+            Set(r, Mappings.Label, a.LabelKey); Set(r, Mappings.Status, a.StatusKey); Set(r, Mappings.Type, (int)a.Type);
+            Set(r, Mappings.RecurrenceInfo, a.RecurrenceInfo?.ToXml());
+            Set(r, Mappings.ReminderInfo, ReminderCollectionXmlPersistenceHelper.CreateSaveInstance(a).ToXml());
             if (a.ResourceId != null) Set(r, Mappings.ResourceId, a.ResourceId);
+            foreach (var m in CustomFieldMappings) Set(r, m.Member, a.CustomFields[m.Name]);
         }
-        protected override Appointment FromRecord(object r) => new Appointment
+        protected override Appointment FromRecord(object r)
         {
-            Source = r,
-            Id = Get(r, Mappings.AppointmentId),
-            Start = Get(r, Mappings.Start) is DateTime s ? s : DateTime.MinValue,
-            End = Get(r, Mappings.End) is DateTime e ? e : DateTime.MinValue,
-            Subject = Convert.ToString(Get(r, Mappings.Subject)),
-            Description = Convert.ToString(Get(r, Mappings.Description)),
-            Location = Convert.ToString(Get(r, Mappings.Location)),
-            AllDay = Get(r, Mappings.AllDay) is bool b && b,
-            LabelKey = Get(r, Mappings.Label),
-            StatusKey = Get(r, Mappings.Status),
-            ResourceId = Get(r, Mappings.ResourceId),
-        };
+            var typ = Get(r, Mappings.Type);
+            var a = new Internal.Implementations.AppointmentInstance(typ == null ? AppointmentType.Normal : (AppointmentType)Convert.ToInt32(typ))
+            {
+                Source = r,
+                Storage = this,
+                Id = Get(r, Mappings.AppointmentId),
+                Start = Get(r, Mappings.Start) is DateTime s ? s : DateTime.MinValue,
+                End = Get(r, Mappings.End) is DateTime e ? e : DateTime.MinValue,
+                Subject = Convert.ToString(Get(r, Mappings.Subject)),
+                Description = Convert.ToString(Get(r, Mappings.Description)),
+                Location = Convert.ToString(Get(r, Mappings.Location)),
+                AllDay = Get(r, Mappings.AllDay) is bool b && b,
+                LabelKey = Get(r, Mappings.Label),
+                StatusKey = Get(r, Mappings.Status),
+                ResourceId = Get(r, Mappings.ResourceId),
+            };
+            if (a.End < a.Start) a.End = a.Start;
+            var ri = Convert.ToString(Get(r, Mappings.RecurrenceInfo));
+            if (!string.IsNullOrEmpty(ri)) { if (a.RecurrenceInfo == null) a.RecurrenceInfo = new RecurrenceInfo(a.Start); a.RecurrenceInfo.FromXml(ri); }
+            var rem = Convert.ToString(Get(r, Mappings.ReminderInfo));
+            if (!string.IsNullOrEmpty(rem)) ReminderCollectionXmlPersistenceHelper.CreateSaveInstance(a).FromXml(rem);
+            foreach (var m in CustomFieldMappings) a.CustomFields[m.Name] = Get(r, m.Member);
+            return a;
+        }
     }
     public partial class ResourceStorage : PersistentObjectStorage<Resource>
     {
+        protected override MappingInfo CreateMappings() => new ResourceMappingInfo();
+        public new ResourceMappingInfo Mappings => (ResourceMappingInfo)base.Mappings;
         protected override object Source(Resource a) => a.Source;
         protected override Resource FromRecord(object r) => new Resource(Get(r, Mappings.Id), Convert.ToString(Get(r, Mappings.Caption))) { Source = r, ParentId = Get(r, Mappings.ParentId) };
-        public Resource GetResourceById(object id) => items.FirstOrDefault(x => Equals(x.Id, id)) ?? ResourceEmpty.Resource;
+        public Resource GetResourceById(object id) => objects.FirstOrDefault(x => Equals(x.Id, id)) ?? ResourceEmpty.Resource;
     }
 
     public partial class SchedulerStorage : Component, ISchedulerStorageBase, ISupportInitialize
@@ -200,7 +274,9 @@ namespace DevExpress.XtraScheduler
             Appointments.Inserted = l => AppointmentsInserted?.Invoke(this, new PersistentObjectsEventArgs(l));
             Appointments.Deleted = l => AppointmentsDeleted?.Invoke(this, new PersistentObjectsEventArgs(l));
             Appointments.Deleting = a => { var e = new PersistentObjectCancelEventArgs(a); AppointmentDeleting?.Invoke(this, e); return !e.Cancel; };
+            WireMore();
         }
+        partial void WireMore();
         public AppointmentStorage Appointments { get; } = new AppointmentStorage();
         public ResourceStorage Resources { get; } = new ResourceStorage();
         public event PersistentObjectsEventHandler AppointmentsInserted;
@@ -317,7 +393,9 @@ namespace DevExpress.XtraScheduler
             list.KeyDown += (s, e) => OnKeyDown(e);
             Storage = new SchedulerStorage();
             services.AddService(typeof(Services.IHeaderCaptionService), new Services.HeaderCaptionService());
+            InitMore();
         }
+        partial void InitMore();
         SchedulerStorage storage;
         public SchedulerStorage Storage
         {
@@ -373,13 +451,20 @@ namespace DevExpress.XtraScheduler
         public void EndInit() { }
         public void RefreshData()
         {
+            if (updateCount > 0) return;
             list.Items.Clear();
             if (storage == null) return;
-            foreach (var a in storage.Appointments.GetAppointments(VisibleInterval).OrderBy(a => a.Start))
+            foreach (var a in storage.GetAppointments(VisibleInterval).OrderBy(a => a.Start))
             {
-                var e = new AppointmentDisplayTextEventArgs(a);
+                var info = new Drawing.AppointmentViewInfo(a);
+                var e = new AppointmentDisplayTextEventArgs(a) { ViewInfo = info };
                 InitAppointmentDisplayText?.Invoke(this, e);
-                list.Items.Add(new ListViewItem(new[] { a.Start.ToString("g"), a.End.ToString("g"), e.Text }) { Tag = a });
+                AppointmentViewInfoCustomizing?.Invoke(this, new AppointmentViewInfoCustomizingEventArgs(info));
+                var item = new ListViewItem(new[] { a.Start.ToString("g"), a.End.ToString("g"), e.Text }) { Tag = a };
+                if (!info.Appearance.BackColor.IsEmpty) item.BackColor = info.Appearance.BackColor;
+                else { var l = storage.Appointments.Labels.GetById(a.LabelKey); if (l != null && !l.Color.IsEmpty) item.BackColor = l.Color; }
+                if (!info.Appearance.ForeColor.IsEmpty) item.ForeColor = info.Appearance.ForeColor;
+                list.Items.Add(item);
             }
         }
         public void GoToToday() { Start = DateTime.Today; VisibleIntervalChanged?.Invoke(this, EventArgs.Empty); }
