@@ -14,7 +14,7 @@ Partial Public Class uPanelGridSaldo
     Inherits ObneDor.Fw.Win.uPanelGrid
     Implements iFiscalEcoSunForm
 
-    Private ReadOnly Property iFiscalEcoSunForm_ADE As AplikaciaDataEcosun Implements iFiscalEcoSunForm.ADE
+    Private ReadOnly Property ADE As AplikaciaDataEcosun Implements iFiscalEcoSunForm.ADE
         Get
             ' Throws InvalidCastException if the application data is not AplikaciaDataEcosun.
             Return DirectCast(oAplikaciaData, AplikaciaDataEcosun)

@@ -12,7 +12,7 @@ Imports ObneDor.Fw.Win
 Imports System.IO
 Imports System.Text
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class uPanelGridOrganizacia
     Inherits uPanelGrid
 
@@ -38,7 +38,7 @@ Partial Public Class uPanelGridOrganizacia
         fv.Dispose()
 
         If oznacene = 0 Then
-            Win.Info.Vystraha(My.Resources.Pro_uPanelGridOrganizacia_ZiadnaOrganizaciaNieJeVybranaNaSpracovanie)
+            Fw.Win.Info.Vystraha(My.Resources.Pro_uPanelGridOrganizacia_ZiadnaOrganizaciaNieJeVybranaNaSpracovanie)
             Exit Sub
         End If
 
@@ -86,7 +86,7 @@ Partial Public Class uPanelGridOrganizacia
         fzo.Dispose()
         AplikaciaWin.AktualizujProgress(String.Empty, String.Empty, String.Empty, -3, False, False)
         Me.RefreshGrid()
-        Win.Info.Oznam(My.Resources.Pro_uPanelGridOrganizacia_ZaradenieDoWebovychObchodovPrebehlo)
+        Fw.Win.Info.Oznam(My.Resources.Pro_uPanelGridOrganizacia_ZaradenieDoWebovychObchodovPrebehlo)
 
     End Sub
 
@@ -228,7 +228,7 @@ Partial Public Class uPanelGridOrganizacia
         If org Is Nothing Then Exit Sub
 
         If finst.Init = False Then
-            Win.Info.Zakaz(My.Resources.Pro_uPanelGridOrganizacia_NepodariloSaInicializovatPristupNaFinstat)
+            Fw.Win.Info.Zakaz(My.Resources.Pro_uPanelGridOrganizacia_NepodariloSaInicializovatPristupNaFinstat)
             Exit Sub
         End If
 
@@ -275,11 +275,11 @@ Partial Public Class uPanelGridOrganizacia
         fv.Dispose()
 
         If oznacene = 0 Then
-            Win.Info.Vystraha(My.Resources.Pro_uPanelGridOrganizacia_ZiadnaOrganizaciaNieJeVybranaNaSpracovanie)
+            Fw.Win.Info.Vystraha(My.Resources.Pro_uPanelGridOrganizacia_ZiadnaOrganizaciaNieJeVybranaNaSpracovanie)
             Exit Sub
         End If
 
-        If Win.Info.Yn(My.Resources.Pro_uPanelGridOrganizacia_NaVybranychOrganizaciachBuduPrepisaneNasledovneUdaje, My.Resources.Pro_uPanelGridOrganizacia_NazovICDPHDICFakturacnaAdresa, My.Resources.BiPokracovatOtazka) = False Then
+        If Fw.Win.Info.Yn(My.Resources.Pro_uPanelGridOrganizacia_NaVybranychOrganizaciachBuduPrepisaneNasledovneUdaje, My.Resources.Pro_uPanelGridOrganizacia_NazovICDPHDICFakturacnaAdresa, My.Resources.BiPokracovatOtazka) = False Then
             Exit Sub
         End If
 
@@ -290,7 +290,7 @@ Partial Public Class uPanelGridOrganizacia
         Win.AplikaciaWin.AktualizujProgress(String.Format(My.Resources.Pro_uPanelGridOrganizacia_Nacitanie0UdajovZFinstat, text), String.Empty, oznacene.ToString, -1, True, False)
 
         If finst.Init = False Then
-            Win.Info.Zakaz(My.Resources.Pro_uPanelGridOrganizacia_NepodariloSaInicializovatPristupNaFinstat)
+            Fw.Win.Info.Zakaz(My.Resources.Pro_uPanelGridOrganizacia_NepodariloSaInicializovatPristupNaFinstat)
             Exit Sub
         End If
 
@@ -362,18 +362,18 @@ Partial Public Class uPanelGridOrganizacia
         fv.Dispose()
 
         If pocet = 0 Then
-            Win.Info.Vystraha(My.Resources.Pro_uPanelGridOrganizacia_ZiadnaOrganizaciaNieJeVybranaNaSpracovanie)
+            Fw.Win.Info.Vystraha(My.Resources.Pro_uPanelGridOrganizacia_ZiadnaOrganizaciaNieJeVybranaNaSpracovanie)
             Exit Sub
         End If
 
-        If Win.Info.Yn(My.Resources.Pro_uPanelGridOrganizacia_NaVybranychOrganizaciachBuduPrepisaneNasledovneUdaje, My.Resources.Pro_uPanelGridOrganizacia_NazovICDPHDICFakturacnaAdresa, My.Resources.BiPokracovatOtazka) = False Then
+        If Fw.Win.Info.Yn(My.Resources.Pro_uPanelGridOrganizacia_NaVybranychOrganizaciachBuduPrepisaneNasledovneUdaje, My.Resources.Pro_uPanelGridOrganizacia_NazovICDPHDICFakturacnaAdresa, My.Resources.BiPokracovatOtazka) = False Then
             Exit Sub
         End If
 
         Dim doplnitSk = "Doplniť skratku štátu SK aj na prevádzkach a ostatných adresách?" & vbNewLine & vbNewLine &
                         "Voľba Všetky pri SK doplní aj adresy bez štátu pri slovenskej organizácii." & vbNewLine &
                         "Voľba Podľa adresy doplní kód pri názvoch ako Slovensko, Slovenská republika alebo Slovakia."
-        volbaSk = Win.Info.Otazka("Slovensko.Digital", doplnitSk, $"Nie;{volbaVsetkySk};{volbaPodlaAdresy}", 0)
+        volbaSk = Fw.Win.Info.Otazka("Slovensko.Digital", doplnitSk, $"Nie;{volbaVsetkySk};{volbaPodlaAdresy}", 0)
 
         Dim logFilePath As String = Nothing
 
@@ -397,7 +397,7 @@ Partial Public Class uPanelGridOrganizacia
 
         Catch ex As Exception
             GlobalDataError.WriteErrorLog(ex, ADE)
-            Win.Info.Vystraha("Hromadná aktualizácia zo Slovensko.Digital sa prerušila.", ex.Message)
+            Fw.Win.Info.Vystraha("Hromadná aktualizácia zo Slovensko.Digital sa prerušila.", ex.Message)
 
         Finally
             ' This runs on success, failure and cancel alike, so the flag and the progress display
@@ -411,9 +411,9 @@ Partial Public Class uPanelGridOrganizacia
         ' is Nothing and File.Exists returns False.
         If System.IO.File.Exists(logFilePath) Then
             Try
-                Win.Info.ZobrazitLogovySubor(logFilePath)
+                Fw.Win.Info.ZobrazitLogovySubor(logFilePath)
             Catch ex As Exception
-                Win.Info.Vystraha("Log sa nepodarilo otvoriť.", logFilePath, ex.Message)
+                Fw.Win.Info.Vystraha("Log sa nepodarilo otvoriť.", logFilePath, ex.Message)
             End Try
         End If
 

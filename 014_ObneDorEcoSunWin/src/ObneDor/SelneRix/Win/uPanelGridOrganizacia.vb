@@ -11,7 +11,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 Imports ObneDor.SelneRix.Data
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 
 Partial Public Class uPanelGridOrganizacia
     Inherits ObneDor.Fw.Win.uPanelGrid

@@ -11,30 +11,14 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 
     Partial Public Class uPanelGridSaldo
         Inherits uPanelGrid
         Implements iFiscalSelneRixForm
 
-        Public VyberTypNorritec As VyberTypNorritecHelper
-        Public VyberUhradene As VyberUhradeneHelper
-        Public VyberAjvSplat As VyberAjVSplatnosti
-        Public RezimUltraModerne As Boolean
 
-        Public SaldoHelper As ZapisSaldoHelper
 
-        Friend WithEvents BarStaticItemVyber As DevExpress.XtraBars.BarStaticItem
-        Friend WithEvents BarEditItemPV As DevExpress.XtraBars.BarEditItem
-        Friend WithEvents RepositoryItemCheckEditPV As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
-        Friend WithEvents BarEditItemCiastka As DevExpress.XtraBars.BarEditItem
-        Friend WithEvents RepositoryItemCheckEditCiastka As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
-        Friend WithEvents BarEditItemOrg As DevExpress.XtraBars.BarEditItem
-        Friend WithEvents RepositoryItemCheckEditOrg As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
-        Friend WithEvents BarEditItemVS As DevExpress.XtraBars.BarEditItem
-        Friend WithEvents RepositoryItemCheckEditVS As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
-        Friend WithEvents BarButtonItemUpomienky As DevExpress.XtraBars.BarButtonItem
-        Friend WithEvents BarEditItemNekontrolovatSumu As DevExpress.XtraBars.BarEditItem
 
         ''' <summary>
         ''' Zvyrazni hladanu polozku
