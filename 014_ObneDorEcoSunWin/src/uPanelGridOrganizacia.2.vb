@@ -18,7 +18,6 @@ Partial Public Class uPanelGridOrganizacia
     Public WithEvents RepositoryRating As RepositoryItemRatingControl
 #End Region
 
-    Public Overrides Property ExportImport() As Boolean
 
     ''' <summary>
     ''' Pri exporte spravime iny format ako u ostatnych tabuliek...Organizacia ma viac poznamok

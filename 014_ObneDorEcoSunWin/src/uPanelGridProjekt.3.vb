@@ -20,7 +20,6 @@ Imports ObneDor.Fw.Win
 Partial Public Class uPanelGridProjekt
     Inherits uPanelGridProjektUloha
 
-    Private Property gridViewPodpripady As bGridView
 
     Private Sub GridView_CustomDrawCell(sender As Object, e As DevExpress.XtraGrid.Views.Base.RowCellCustomDrawEventArgs) Handles GridView.CustomDrawCell
 

@@ -27,6 +27,11 @@ namespace DevExpress.XtraScheduler
     }
     public partial class SchedulerOptionsCustomization { public AppointmentConflictsMode AllowAppointmentConflicts { get; set; } = AppointmentConflictsMode.Allowed; }
 
+    public partial class TimeInterval
+    {
+        /// <summary>An empty interval.</summary>
+        public TimeInterval() : this(DateTime.MinValue, DateTime.MinValue) { }
+    }
     public partial class TimeIntervalCollection : Collection<TimeInterval>
     {
         public DateTime Start => Count == 0 ? DateTime.MinValue : this.Min(i => i.Start);
