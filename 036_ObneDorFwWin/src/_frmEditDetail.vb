@@ -92,13 +92,7 @@ Public Class _frmEditDetail
                 _objekt = CType(Activator.CreateInstance(EDP.EditObject.GetType(), New Object() {_uow}), XPObjectObneDor)
                 KopirujHodnoty(CType(_uow.GetObjectByKey(EDP.EditObject.GetType(), EDP.EditObject.Session.GetKeyValue(EDP.EditObject)), XPObjectObneDor), _objekt)
             Case Else
-                If EDP.EditObject IsNot Nothing Then
-                    If EDP.EditObject.Session Is _uow Then
-                        _objekt = CType(EDP.EditObject, XPObjectObneDor)
-                    Else
-                        _objekt = CType(_uow.GetObjectByKey(EDP.EditObject.GetType(), EDP.EditObject.Session.GetKeyValue(EDP.EditObject)), XPObjectObneDor)
-                    End If
-                End If
+                InitOprava(EDP)
         End Select
         If _objekt IsNot Nothing AndAlso (_editMod = EditMod.Novy OrElse _editMod = EditMod.Kopia) Then EditObjectCreating()
         _readOnly = (_editMod = EditMod.Prezeranie)
@@ -176,7 +170,7 @@ Public Class _frmEditDetail
     ''' its changes to the form's own code.</summary>
     Private Sub _frmEditDetail_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If DialogResult = DialogResult.OK OrElse SkonciBezZmien OrElse _uow Is Nothing OrElse Not (EDP Is Nothing OrElse EDP.Commit) Then Return
-        If Not _readOnly AndAlso (_uow.GetObjectsToSave().Count > 0 OrElse _uow.GetObjectsToDelete().Count > 0) Then
+        If Not _readOnly AndAlso (EditObjectMaZmenyPoShown OrElse _uow.GetObjectsToSave().Count > 0 OrElse _uow.GetObjectsToDelete().Count > 0) Then
             Select Case XtraMessageBox.Show(My.Resources.Chcete_uložiť_zmeny, My.Resources.Otázka, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                 Case DialogResult.Yes
                     If Uloz(SavedType.SaveAndClose) Then DialogResult = DialogResult.OK Else e.Cancel = True
@@ -190,15 +184,15 @@ Public Class _frmEditDetail
     End Sub
 
     Private Sub BarButtonItemUloz_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemUloz.ItemClick
-        Save(SavedType.SaveOnly)
+        BarKlikUloz()
     End Sub
 
     Private Sub BarButtonItemUlozZavri_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemUlozZavri.ItemClick
-        Save(SavedType.SaveAndClose)
+        BarKlikUlozZavri()
     End Sub
 
     Private Sub BarButtonItemZavri_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemZavri.ItemClick
-        Zrus()
+        BarKlikZavri()
     End Sub
 
     ''' <summary>Saves and opens a new record of the same kind from the grid.</summary>
@@ -269,10 +263,12 @@ Public Class _frmEditDetail
     End Function
 
     Private Sub _frmEditDetail_Load(sender As Object, e As EventArgs) Handles Me.Load
+        PoInitEditObject()
+        NastavOpravneniaOpravaNovy()
+        If _editMod = EditMod.Prezeranie Then _readOnly = True
         InitPanels()
         FormLoad()
-        NastavOpravneniaOpravaNovy()
-        If _readOnly OrElse _editMod = EditMod.Prezeranie Then ZakazOpravuNovy(False, False)
+        If _readOnly Then ZakazOpravuNovy(False, False)
         RaiseEvent PoNacitaniRozlozenia()
     End Sub
 
@@ -300,14 +296,15 @@ Public Class _frmEditDetail
         Dim zrusit As Boolean = False
         RaiseEvent BeforeEditObjectSave(zrusit)
         If zrusit Then Return False
-        If _objekt IsNot Nothing AndAlso Not ValidaciaEditObjektu(_objekt) Then Return False
+        If Not ValidaciaDat() Then Return False
         _objekt?.Save()
         ' A new record of an edited object's child grid (ChildEdit) joins that object's collection; the owner's form stores it.
         If _editMod = EditMod.Novy AndAlso EDP?.PanelGrid?.Rezim = ePanelRezim.ChildEdit AndAlso Not String.IsNullOrEmpty(EDP.DetailMember) Then
             Dim kolekcia = TryCast(TryCast(EDP.ParentObject, XPObjectObneDor)?.GetMemberValue(EDP.DetailMember), IList)
             If kolekcia IsNot Nothing AndAlso Not kolekcia.Contains(_objekt) Then kolekcia.Add(_objekt)
         End If
-        If EDP Is Nothing OrElse EDP.Commit Then _uow?.CommitChanges()
+        EditObjektCommited = (EDP Is Nothing OrElse EDP.Commit) AndAlso _uow IsNot Nothing
+        If EditObjektCommited Then _uow.CommitChanges()
         SaveStatus = eSaveStatus.Saved
         RaiseEvent AfterSave()
         ' The grid the form was opened from hears of the stored record (its hooks) and shows it.
@@ -315,7 +312,7 @@ Public Class _frmEditDetail
         If panel IsNot Nothing Then
             If _editMod = EditMod.Novy Then panel.UdalostUlozeniaNovyZaznam(_objekt)
             panel.VyvolajZmenaGriduZEditFormu(Me, _objekt, EDP.Commit, eSaveStatus.Saved)
-            If EDP.Commit Then panel.RefreshGrid()
+            If EDP.Commit AndAlso TrebaRefreshGridu Then panel.RefreshGrid()
         End If
         Return True
     End Function
