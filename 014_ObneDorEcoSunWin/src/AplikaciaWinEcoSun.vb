@@ -213,7 +213,7 @@ Public Class AplikaciaWinEcoSun
         AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Fiscal(True)?.Dispose()
     End Sub
 
-    Public Overrides Sub InicializujData(coSpust As EcoSpustit, vymazkonstrain As Boolean, Optional AplikaciaDataRok As AplikaciaData = Nothing, Optional naplnenieCiselnikov As eNaplnenieCiselnikov = eNaplnenieCiselnikov.nedefinovane)
+    Public Overrides Sub InicializujData(coSpust As EcoSpustit, vymazkonstrain As Boolean, Optional AplikaciaDataRok As AplikaciaData = Nothing, Optional naplnenieCiselnikov As eNaplnenieCiselnikov = eNaplnenieCiselnikov.Ziadne)
         If AplikaciaDataRok Is Nothing Then AplikaciaDataRok = AplikaciaData
         Dim adata As AplikaciaDataEcosun = AplikaciaDataRok
         If adata.AktualneSDatoveProstredie.JeRemote AndAlso adata.AktualnaVerziaDat = 0 Then OverVerziuCentralyPredPrvymZapnutim(adata)

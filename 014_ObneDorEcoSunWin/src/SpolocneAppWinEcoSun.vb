@@ -18,7 +18,7 @@ Public Class SpolocneAppWinEcoSun
     ''' the key "{Nazov};01;{type code}", unless ROTDict already holds that key. Its yearly
     ''' tables are then converted.
     ''' </summary>
-    Public Overrides Sub VyvolajKonverziuRocnychDat(Optional PreAkyTyp As eAplikaciaTyp = eAplikaciaTyp.None)
+    Public Overrides Sub VyvolajKonverziuRocnychDat(Optional PreAkyTyp As eAplikaciaTyp = eAplikaciaTyp.eApUctovnictvo)
         MyBase.VyvolajKonverziuRocnychDat(PreAkyTyp)
         Using uow = New UnitOfWorkEcoSun(Me.oAppWin.AplikaciaData)
 

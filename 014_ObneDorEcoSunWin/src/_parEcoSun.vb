@@ -570,7 +570,7 @@ Partial Public Class _parEcoSun : Inherits parParametreBase
     End Sub
 
     Sub SetForeColor(row As DevExpress.XtraVerticalGrid.Rows.EditorRow)
-        Dim farba As Drawing.Color
+        Dim farba As System.Drawing.Color
         farba = GetUserForeColor()
 
 
@@ -592,32 +592,32 @@ Partial Public Class _parEcoSun : Inherits parParametreBase
     ''' Colours follow the panel's BackColor at the time of the call: light text on a dark
     ''' background, dark text otherwise. Each scope has its own pair.
     ''' </summary>
-    Function GetUserForeColor() As Drawing.Color
+    Function GetUserForeColor() As System.Drawing.Color
 
         If Systemove.TmavaFarba(BackColor) Then
-            Return Drawing.Color.FromArgb(255, 181, 217, 255)
+            Return System.Drawing.Color.FromArgb(255, 181, 217, 255)
         Else
-            Return Drawing.Color.FromArgb(13, 36, 107)
+            Return System.Drawing.Color.FromArgb(13, 36, 107)
         End If
     End Function
-    Private Function GetUserGroupForeColor() As Drawing.Color
+    Private Function GetUserGroupForeColor() As System.Drawing.Color
 
         If Systemove.TmavaFarba(BackColor) Then
-            Return Drawing.Color.FromArgb(181, 255, 217)
+            Return System.Drawing.Color.FromArgb(181, 255, 217)
         Else
-            Return Drawing.Color.FromArgb(13, 87, 36)
+            Return System.Drawing.Color.FromArgb(13, 87, 36)
         End If
     End Function
-    Function GetPcForeColor() As Drawing.Color
+    Function GetPcForeColor() As System.Drawing.Color
 
         If Systemove.TmavaFarba(BackColor) Then
-            Return Drawing.Color.FromArgb(255, 217, 181)
+            Return System.Drawing.Color.FromArgb(255, 217, 181)
         Else
-            Return Drawing.Color.FromArgb(107, 36, 13)
+            Return System.Drawing.Color.FromArgb(107, 36, 13)
         End If
     End Function
 
-    Private Sub SetForeColor(prvok As Control, farba As Drawing.Color)
+    Private Sub SetForeColor(prvok As Control, farba As System.Drawing.Color)
         prvok.ForeColor = farba
         ' The caption of the owning layout item is coloured as well, but only when the direct
         ' parent is a LayoutControl.

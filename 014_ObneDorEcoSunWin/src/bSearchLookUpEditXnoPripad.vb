@@ -1,8 +1,8 @@
 Imports ObneDor.EcoSun.Data
-Imports Devexpress = ObneDor.Fw.Win
+Imports ObneDor.Fw.Win
 
 Public Class bSearchLookUpEditXnoPripad
-    Inherits Devexpress.bSearchLookUpEditXno
+    Inherits bSearchLookUpEditXno
 
 
     Private Property lTypPripadu As eTypPripadu = eTypPripadu.bdsj

@@ -248,6 +248,11 @@ Public Enum eAkyJeKluc
     Ziaden = 0
     Plny = 1
     Casovy = 2
+    ' Names the licence windows (014) use for the states above.
+    Neplatny = Zly
+    NeznamyKluc = Zly
+    PlnyKluc = Plny
+    CasovyKluc = Casovy
 End Enum
 
 ''' <summary>

@@ -530,4 +530,7 @@ Public Enum FakturaTlacakFV
     ''' name may give either member.
     ''' </summary>
     BASEDEF = 136
+    ' The invoice panel's PDF print choice, the default of SpolFunES.AutomatGenerovaniePDF (014): the Slovak invoice,
+    ' which DokladPrecislovanie passes as the number 132.
+    uPanelGridVVPDF = SK
 End Enum

@@ -9,7 +9,7 @@ Public Class Demo
     Private AkeDemo As eAplikaciaTyp
     Private AktualneDemo As DemoBase 'Predok
 
-    Private oAplikaciaDataSelneRix As Data.AplikaciaDataSelnerix
+    Private oAplikaciaDataSelneRix As AplikaciaDataSelnerix
     Private Sub Demo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 

@@ -4,7 +4,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class MenuOasis
     Inherits ObneDor.Fw.Win.MenuMain
 

@@ -11,7 +11,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.SelneRix.Data.Esw
 
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 
 Partial Public Module SpolFunES
 

@@ -3,7 +3,7 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Win
 Imports ObneDor.SelneRix.Data
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Module SpolFunES
 
 

@@ -8,7 +8,7 @@ Imports ObneDor.Fw.Base
 Imports DevExpress.Data.Filtering
 
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Module SpolFunES
 
     Public Sub AutomatickeParovaniePlatieb(oAplikaciaWin As AplikaciaWin, doklad As tBankovyDoklad, ParovatAkZhodaVsCiastka As Boolean, Optional ParovatAkZhodaIdOrgCiastka As Boolean = False)

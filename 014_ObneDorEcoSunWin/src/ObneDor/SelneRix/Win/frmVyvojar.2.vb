@@ -10,7 +10,7 @@ Imports ObneDor.Fw.Win
 Imports System.IO
 Imports ObneDor.SelneRix.Data
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class frmVyvojar
     Inherits bXtraFormSelneRix
     Implements iFiscalSelneRixForm

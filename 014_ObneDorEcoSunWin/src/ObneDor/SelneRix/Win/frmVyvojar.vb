@@ -26,7 +26,7 @@ Imports DevExpress.Xpo
 Imports DevExpress.Xpo.DB
 Imports DevExpress.Data.Filtering
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class frmVyvojar
     Inherits bXtraFormSelneRix
     Implements iFiscalSelneRixForm
