@@ -1150,5 +1150,16 @@ Namespace My.Resources
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
+
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap (the main window's image for the PRO
+        '''  approval lists, frmMDIEcoSunMain.13.vb).
+        '''</summary>
+        Public ReadOnly Property DocumentText_OK() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("DocumentText_OK", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
     End Module
 End Namespace

@@ -1,7 +1,7 @@
 Imports ObneDor.EcoSun.Win
 Imports ObneDor.Fw.Win
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class MenuPRO
 	Inherits ObneDor.Fw.Win.MenuMain
 

@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Win
 Imports ObneDor.SelneRix.Data
 Imports DevExpress.XtraBars
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class MenuUTZ
     Inherits Fw.Win.MenuMain
 
