@@ -13,6 +13,7 @@ Imports ObneDor.EcoSun.Data
 Imports ObneDor.Fw.Data
 Public Class AktivaciaPosliLicencie
     Inherits ObneDor.Fw.Win.bXtraForm
+    Private oText_XML As WinLicencie
 
     Public Sub New(ByVal lAplikaciaWin As ObneDor.Fw.Win.AplikaciaWin, ByVal lText_XML As WinLicencie)
         MyBase.New(lAplikaciaWin)

@@ -6,6 +6,7 @@ Imports ObneDor.EcoSun.Data
 
 Public Class AktivaciaZadatKluc
     Inherits bXtraForm
+    Private oText_XML As WinLicencie
 
     Public ZiadostOid As String = String.Empty
     Public IdZiadosti As String = String.Empty

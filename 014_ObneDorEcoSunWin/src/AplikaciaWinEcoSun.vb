@@ -34,6 +34,12 @@ Public Class AplikaciaWinEcoSun
             Return DirectCast(AplikaciaData, AplikaciaDataEcosun)
         End Get
     End Property
+    ''' <summary>SelneRix spelling of AplikaciaDataEcoSun (the SelneRix files call it so).</summary>
+    Public ReadOnly Property AplikaciaDataSelneRix As AplikaciaDataEcosun
+        Get
+            Return AplikaciaDataEcoSun
+        End Get
+    End Property
 
 
     Public Overrides Function ZmenAplikaciuAkTreba(obdotyp As String) As String

@@ -6,6 +6,7 @@ Imports ObneDor.Fw.Win
 ''' </summary>
 Public Class OnlineAktivacia
     Inherits ObneDor.Fw.Win.bXtraForm
+    Private oText_XML As WinLicencie
 
     Sub New(ByVal lAplikaciaWin As AplikaciaWin, ByVal lText_XML As WinLicencie)
         MyBase.New(lAplikaciaWin)

@@ -392,4 +392,8 @@ Partial Public Module SpolFunES
     End Sub
 
 
+    ''' <summary>Whether an editor's EditValue holds a value (DataSpolFun.MaHodnotu); the window files call it unqualified.</summary>
+    Public Function MaHodnotu(EditValue As Object) As Boolean
+        Return DataSpolFun.MaHodnotu(EditValue)
+    End Function
 End Module

@@ -37,6 +37,12 @@ Partial Public Class frmMDIEcoSunMain
             Return DirectCast(AplikaciaWin.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun)
         End Get
     End Property
+    ''' <summary>SelneRix spelling of AplikaciaDataEcoSun (the SelneRix files call it so).</summary>
+    Public ReadOnly Property AplikaciaDataSelneRix() As ObneDor.EcoSun.Data.AplikaciaDataEcosun
+        Get
+            Return AplikaciaDataEcoSun
+        End Get
+    End Property
 
     ''' <summary>
     ''' Only Oasis, PrijatieUhrady and Jedalen start the yearly closing. Any other application type

@@ -80,19 +80,19 @@ Partial Public Class frmVyvojar
         Dim ChybaInicializacie As String = String.Empty
         ' The wait indicator is closed before any message below is shown, so no message appears
         ' under it.
-        If (Me.Fiscal.DajZobrazujWaitATextPocasKomunikacieSPokladnou(Me.ADE)) Then Win.AplikaciaWin.WaitKolieskoAKratkyTextStart(FiscalEcoSun.ZobrazovaneWaitATextNadpisStart, FiscalEcoSun.ZobrazovaneWaitATextTextStart, Me.FindForm())
+        If (Me.Fiscal.DajZobrazujWaitATextPocasKomunikacieSPokladnou(Me.ADE)) Then Fw.Win.AplikaciaWin.WaitKolieskoAKratkyTextStart(FiscalEcoSun.ZobrazovaneWaitATextNadpisStart, FiscalEcoSun.ZobrazovaneWaitATextTextStart, Me.FindForm())
         ' ChybaInicializacie starts empty; the text Start leaves in it is what the user sees on
         ' failure.
         Dim Stav As Boolean = Me.Fiscal.Start(Me.ADE, False, ChybaInicializacie)
-        If (Me.Fiscal.DajZobrazujWaitATextPocasKomunikacieSPokladnou(Me.ADE)) Then Win.AplikaciaWin.WaitKolieskoAKratkyTextEnd()
+        If (Me.Fiscal.DajZobrazujWaitATextPocasKomunikacieSPokladnou(Me.ADE)) Then Fw.Win.AplikaciaWin.WaitKolieskoAKratkyTextEnd()
 
         If (Stav = False) Then
-            Win.Info.Zakaz(ChybaInicializacie)
+            Fw.Win.Info.Zakaz(ChybaInicializacie)
             Return False
         End If
 
         If (Me.Fiscal.JeMoznyPredaj = False) Then
-            Win.Info.Vystraha("Fiškálna tlačiareň nie je v stave umožnujúci predaj!")
+            Fw.Win.Info.Vystraha("Fiškálna tlačiareň nie je v stave umožnujúci predaj!")
             Return False
         End If
 

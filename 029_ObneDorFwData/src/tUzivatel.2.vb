@@ -462,7 +462,7 @@ Public Class tUzivatel
     ''' the rest is used. For example, "ObjednavkaDetail" matches "Objednavka" or
     ''' "ObjednavkaPolozky", whichever is enumerated first.
     ''' </summary>
-    Public Function PristupAgendaCZV(IdOpravnenia As String, CoPotrebujem As eOpravnenieAgendaCo) As eOpravnenieAgendaUzivatel
+    Public Function PristupAgendaCZV(IdOpravnenia As String, Optional CoPotrebujem As eOpravnenieAgendaCo = eOpravnenieAgendaCo.Čítanie) As eOpravnenieAgendaUzivatel
         Dim vrchnePravo As String = IdOpravnenia.Substring(0, IdOpravnenia.Length).Replace("Detail", String.Empty)
         Dim oprKey As String = Nothing
         If AktualneOpravneniaAgendy Is Nothing Then

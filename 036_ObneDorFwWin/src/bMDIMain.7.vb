@@ -439,7 +439,7 @@ Partial Public Class bMDIMain
         Sub New()
         End Sub
 
-        Sub New(ByVal lFormType As Type, lFormCaption As String, lFormImage As System.Drawing.Image, ByVal lNavBar As String, ByVal lParentGroup As String, ByVal lParentGroupLink As String, Optional ByVal lFormParam As FormParam = Nothing)
+        Sub New(ByVal lFormType As Type, lFormCaption As String, lFormImage As System.Drawing.Image, ByVal lNavBar As String, Optional ByVal lParentGroup As String = Nothing, Optional ByVal lParentGroupLink As String = Nothing, Optional ByVal lFormParam As FormParam = Nothing)
             ' In design mode the constructor leaves every field at its default.
             If Systemove.IsDesignMode Then
                 Exit Sub

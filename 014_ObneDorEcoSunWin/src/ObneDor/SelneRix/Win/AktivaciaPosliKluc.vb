@@ -8,6 +8,7 @@ Imports DevExpress.XtraReports.UI
 
 Namespace Global.ObneDor.SelneRix.Win
 Public Class AktivaciaPosliKluc
+    Private oText_XML As WinLicencie
 
     ''' <summary>
     ''' lText_XML must not be Nothing, and without a licence request its

@@ -8,6 +8,13 @@ Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class MenuOasis
     Inherits ObneDor.Fw.Win.MenuMain
 
+    ''' <summary>SelneRix spelling of the main window (MainHlavneOknoEcoSun).</summary>
+    Private ReadOnly Property MainHlavneOknoSelneRix As frmMDIEcoSunMain
+        Get
+            Return MainHlavneOknoEcoSun
+        End Get
+    End Property
+
     ''' <summary>
     ''' Sets Visibility on every menu item from the enabled modules, the licence edition, the
     ''' current user's rights and customer flags. Order matters: several items are assigned more

@@ -12,7 +12,7 @@ Namespace Global.ObneDor.EcoSun.Win
 Partial Public Module SpolFunES
 
     Public Sub AutomatickeParovaniePlatieb(oAplikaciaWin As AplikaciaWin, doklad As tBankovyDoklad, ParovatAkZhodaVsCiastka As Boolean, Optional ParovatAkZhodaIdOrgCiastka As Boolean = False)
-        Win.AplikaciaWin.AktualizujProgress("Hromadné párovanie platieb", String.Empty, doklad.Polozky.Count.ToString, -1, False, False)
+        Fw.Win.AplikaciaWin.AktualizujProgress("Hromadné párovanie platieb", String.Empty, doklad.Polozky.Count.ToString, -1, False, False)
         Dim pomSaldoHelper As ZapisSaldoHelper = New ZapisSaldoHelper(oAplikaciaWin)
         Dim i As Integer = 0
         ' When both flags are set, matching by VS wins. With neither set, items are still
@@ -53,22 +53,22 @@ Partial Public Module SpolFunES
     End Sub
 
     Public Sub AutomatickeParovaniePlatiebJU(oAplikaciaWin As AplikaciaWin, doklad As tPenaznyDennikDoklad, ParovatAkZhodaVsCiastka As Boolean, Optional ParovatAkZhodaIdOrgCiastka As Boolean = False)
-        Win.AplikaciaWin.AktualizujProgress("Hromadné párovanie platieb", String.Empty, doklad.Polozky.Count.ToString, -1, False, False)
+        Fw.Win.AplikaciaWin.AktualizujProgress("Hromadné párovanie platieb", String.Empty, doklad.Polozky.Count.ToString, -1, False, False)
         Dim eCoParovat As eSaldoParovanieZhoda = If(ParovatAkZhodaVsCiastka, eSaldoParovanieZhoda.ParovatAkZhodaVsCiastka, If(ParovatAkZhodaIdOrgCiastka, eSaldoParovanieZhoda.ParovatAkZhodaIdOrgCiastka, eSaldoParovanieZhoda.BezParovania))
         Dim NespParovane As List(Of String)
 
         ' Finally closes the progress even when pairing throws. The exception then propagates and
         ' the warning below is not shown.
         Try
-            NespParovane = ZapisSaldoHelper.ParujPolozkyJU(doklad.Polozky.Cast(Of tPenaznyDennik), oAplikaciaWin, eCoParovat, Sub(polozka, pozicia) Win.AplikaciaWin.AktualizujProgress($"Položka výpisu {doklad.CisloDokladu} {pozicia}/{doklad.Polozky.Count}", String.Empty, String.Empty, pozicia, False, False))
+            NespParovane = ZapisSaldoHelper.ParujPolozkyJU(doklad.Polozky.Cast(Of tPenaznyDennik), oAplikaciaWin, eCoParovat, Sub(polozka, pozicia) Fw.Win.AplikaciaWin.AktualizujProgress($"Položka výpisu {doklad.CisloDokladu} {pozicia}/{doklad.Polozky.Count}", String.Empty, String.Empty, pozicia, False, False))
 
         Finally
-            Win.AplikaciaWin.AktualizujProgress(String.Empty, String.Empty, String.Empty, -3, False, False)
+            Fw.Win.AplikaciaWin.AktualizujProgress(String.Empty, String.Empty, String.Empty, -3, False, False)
 
         End Try
 
         If NespParovane.Count > 0 Then
-            Win.Info.Vystraha({"Niektoré položky zostali nespárované:" & Environment.NewLine & String.Join(Environment.NewLine, NespParovane)})
+            Fw.Win.Info.Vystraha({"Niektoré položky zostali nespárované:" & Environment.NewLine & String.Join(Environment.NewLine, NespParovane)})
 
         End If
 
@@ -86,7 +86,7 @@ Partial Public Module SpolFunES
         ' A yes answer considers only follow-ups 1 and 2, a no answer only 3 and 4. The other pair
         ' keeps whatever values the helper already had.
         If lHelper.AleboOtazka.IsNotEmpty Then
-            If Win.Info.Yn(lHelper.AleboOtazka) Then
+            If Fw.Win.Info.Yn(lHelper.AleboOtazka) Then
                 lHelper.RobitDalsiuUlohu1 = RozhodniUlohu(lHelper.MozeRobitDalsiuUlohu1, lHelper.Otazka1)
                 lHelper.RobitDalsiuUlohu2 = RozhodniUlohu(lHelper.MozeRobitDalsiuUlohu2, lHelper.Otazka2)
 
@@ -124,7 +124,7 @@ Partial Public Module SpolFunES
         ' Only AkUserChce asks the user. Ano is always yes, and any other value is no without a
         ' question.
         If MozeRobitDalsiuUlohu = eRobitDalsiuUlohu.AkUserChce Then
-            lRobitDalsiuUlohu = Win.Info.Yn(otazka)
+            lRobitDalsiuUlohu = Fw.Win.Info.Yn(otazka)
         ElseIf MozeRobitDalsiuUlohu = eRobitDalsiuUlohu.Ano Then
             lRobitDalsiuUlohu = True
 
@@ -166,7 +166,7 @@ Partial Public Module SpolFunES
         Dim oznaceneZaznamy = panel.DajOznacene(formVyberSuboru.Vyber, Nothing)
 
         If oznaceneZaznamy Is Nothing Then
-            Win.Info.Zakaz({"Žiadne dáta pre export"})
+            Fw.Win.Info.Zakaz({"Žiadne dáta pre export"})
             Exit Sub
 
         End If
@@ -179,32 +179,32 @@ Partial Public Module SpolFunES
         Try
             lFiInfoSubor = New IO.FileInfo(lVybranySubor)
         Catch ex As Exception
-            Win.Info.Zakaz({$"Neplatná cesta alebo názov súboru pre export: {lVybranySubor}"})
+            Fw.Win.Info.Zakaz({$"Neplatná cesta alebo názov súboru pre export: {lVybranySubor}"})
             Exit Sub
 
         End Try
 
         If Not My.Computer.FileSystem.DirectoryExists(lFiInfoSubor.DirectoryName) Then
-            Win.Info.Zakaz({$"Cieľový priečinok {lFiInfoSubor.DirectoryName} neexistuje"})
+            Fw.Win.Info.Zakaz({$"Cieľový priečinok {lFiInfoSubor.DirectoryName} neexistuje"})
             Exit Sub
 
         End If
 
         If Not Subory.JeKorektnaCestaNazovSuboru(lVybranySubor) Then
-            Win.Info.Zakaz({$"Neplatný názov súboru pre export: {lVybranySubor}"})
+            Fw.Win.Info.Zakaz({$"Neplatný názov súboru pre export: {lVybranySubor}"})
             Exit Sub
 
         End If
 
         If lFiInfoSubor.Exists Then
-            If Not Win.Info.Yn($"Súbor pre export: {lVybranySubor} už existuje.",
+            If Not Fw.Win.Info.Yn($"Súbor pre export: {lVybranySubor} už existuje.",
                                $"Pokračovať a exportovať {oznaceneZaznamy.Count} záznamov?") Then
                 Exit Sub
 
             End If
 
         Else
-            If Not Win.Info.Yn($"Exportovať {oznaceneZaznamy.Count} záznamov") Then
+            If Not Fw.Win.Info.Yn($"Exportovať {oznaceneZaznamy.Count} záznamov") Then
                 Exit Sub
 
             End If
@@ -219,7 +219,7 @@ Partial Public Module SpolFunES
         RemoveHandler lExportImport.Priebeh, AddressOf AplikaciaWin.AktualizujProgress
 
         If lExportOK Then
-            If Win.Info.Yn("Export bol dokončený", "Otvoriť cieľový priečinok?") Then
+            If Fw.Win.Info.Yn("Export bol dokončený", "Otvoriť cieľový priečinok?") Then
                 Systemove.OtvorPriecinok(New IO.FileInfo(lVybranySubor).DirectoryName, ProcessWindowStyle.Normal)
 
             End If
@@ -241,14 +241,14 @@ Partial Public Module SpolFunES
         Dim lVybranyImportovanySubor As String = formVyberSuboru.Subor
 
         If Not IO.File.Exists(lVybranyImportovanySubor) Then
-            Win.Info.Zakaz({$"Súbor {lVybranyImportovanySubor} neexistuje"})
+            Fw.Win.Info.Zakaz({$"Súbor {lVybranyImportovanySubor} neexistuje"})
             Exit Sub
 
         End If
 
         Dim lExportImport = New ExportImportXpo(lData)
 
-        If Not Win.Info.Yn($"Importovať dáta zo súboru {lVybranyImportovanySubor}?") Then
+        If Not Fw.Win.Info.Yn($"Importovať dáta zo súboru {lVybranyImportovanySubor}?") Then
             Exit Sub
 
         End If
@@ -258,7 +258,7 @@ Partial Public Module SpolFunES
         RemoveHandler lExportImport.Priebeh, AddressOf AplikaciaWin.AktualizujProgress
 
         If lImportovaneZaznamy.Item1 Then
-            Win.Info.Oznam($"Bolo importovaných {lImportovaneZaznamy.Item2} záznamov")
+            Fw.Win.Info.Oznam($"Bolo importovaných {lImportovaneZaznamy.Item2} záznamov")
 
         End If
         ' The grid is refreshed whatever the import result.
