@@ -8,4 +8,25 @@ Public Class EcoSunGlobal
 
     Public Shared Property PocetUzivatelov As Integer
 
+    ''' <summary>
+    ''' Which tasks, messages or calls a list or the main window's counters show (GridUloha, uPanelGridUloha and the
+    ''' main window's notifications of unread items).
+    ''' </summary>
+    Public Enum EnumTypZobrazNeprecitane
+        AllUlohy
+        Ulohy
+        UlohyPrec
+        UlohyDone
+        UlohyDokoncene
+        UlohyWithoutVyfakturovane
+        Neprecitane
+        PrecitaneZadanim
+        VsetkyNeprecitane
+        Spravy
+        SpravyNezobrazene
+        ZmeskaneHovory
+        ' The web part's spelling.
+        Úlohy = Ulohy
+    End Enum
+
 End Class

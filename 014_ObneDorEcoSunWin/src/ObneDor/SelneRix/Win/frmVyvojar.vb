@@ -31,7 +31,6 @@ Partial Public Class frmVyvojar
     Inherits bXtraFormSelneRix
     Implements iFiscalSelneRixForm
 
-    Friend WithEvents BButtonEditWithFields1 As bButtonEditWithFields
 
     Private Sub btnShowTimer_Click(sender As Object, e As EventArgs) Handles btnShowTimer.Click
     End Sub
