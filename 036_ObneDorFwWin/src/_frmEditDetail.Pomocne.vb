@@ -20,10 +20,14 @@ Partial Public Class _frmEditDetail
     End Property
 
     ''' <summary>True when the form stores its unit of work itself (False: the caller commits).</summary>
-    Public ReadOnly Property Commit As Boolean
+    Public Property Commit As Boolean
         Get
             Return EDP Is Nothing OrElse EDP.Commit
         End Get
+        Set(value As Boolean)
+            If EDP Is Nothing Then EDP = New EditDetailParametre
+            EDP.Commit = value
+        End Set
     End Property
 
     ''' <summary>The member of the parent object whose collection a new record joins.</summary>
@@ -196,13 +200,6 @@ Partial Public Class _frmEditDetail
     Public Sub BindSearchLookUpEdit(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lDataSource As Object, ByVal lDataMember As String,
                                     ByVal lStlpce As String(), Optional ByVal lSirkaPopup As Integer = 0, Optional ByVal lTextPrazdny As String = "")
         BindXpoGridLookup(lLookUpEdit, lDisplayMember, lDataSource, lDataMember, lStlpce, lSirkaPopup, lTextPrazdny)
-    End Sub
-
-    ''' <summary>A search lookup over a query (a QueryHelper or a query object).</summary>
-    Public Sub BindSearchLookUpEditLinq(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lQuery As Object, ByVal lDataMember As String,
-                                        ByVal lStlpce As String(), Optional ByVal lSirkaPopup As Integer = 0, Optional ByVal lSirkaPopupOkna As Integer = 0)
-        SpolFun.BindSearchLookUpEditLinq(lLookUpEdit, lDisplayMember, lQuery, lDataMember, lStlpce, Nothing, lSirkaPopup, lSirkaPopupOkna)
-        Naviaz(TryCast(lLookUpEdit, Control), "EditValue", lDataMember)
     End Sub
 
     ''' <summary>A lookup over a query of the form's unit of work.</summary>
