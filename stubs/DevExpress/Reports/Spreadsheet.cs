@@ -53,8 +53,9 @@ namespace DevExpress.Spreadsheet
 
     public partial class Worksheet
     {
-        internal Worksheet(XElement sheetData, string name) { Name = name; Rows = new RowCollection(sheetData); }
-        public string Name { get; }
+        internal Worksheet(XElement sheetData, string name) { nazov = name; Rows = new RowCollection(sheetData); }
+        string nazov;
+        public string Name { get => nazov; set { nazov = value; if (xl != null) xl.Name = value; } }
         public RowCollection Rows { get; }
     }
 
