@@ -331,11 +331,11 @@ Partial Public Class EditVykonTechnika
             aVykonTechnikaPoDnoch.DruhVtz = aPrehliadka.DruhVtz
 
             'Typ el zariadenia
-            If aVykonTechnikaPoDnoch.DruhVtz = EnumDruhVTZ.VTZ_20_ELEKTRICKE_ZARIADENIA Then
+            If aVykonTechnikaPoDnoch.DruhVtz = EnumDruhVTZ.Elektrické Then
                 aVykonTechnikaPoDnoch.TypZariadeniaElektricke = CType(aPrehliadka.Zariadenie, tVtzZariadenieElektricke).TypZariadeniaElektricke
-            ElseIf aVykonTechnikaPoDnoch.DruhVtz = EnumDruhVTZ.VTZ_32_POZIARNE_UZAVERY Then
+            ElseIf aVykonTechnikaPoDnoch.DruhVtz = EnumDruhVTZ.Uzavery Then
                 aVykonTechnikaPoDnoch.DruhZariadeniaUzaver = CType(aPrehliadka.Zariadenie, tVtzPoziarnyUzaver).DruhZariadeniaUzaver
-            ElseIf aVykonTechnikaPoDnoch.DruhVtz = EnumDruhVTZ.VTZ_30_ZARIADENIA_PHP Then
+            ElseIf aVykonTechnikaPoDnoch.DruhVtz = EnumDruhVTZ.PHP Then
                 aVykonTechnikaPoDnoch.DruhZariadenia = aPrehliadka.Zariadenie.DruhZariadenia
             Else
                 aVykonTechnikaPoDnoch.Skupina = aPrehliadka.Zariadenie.Skupina
@@ -435,11 +435,11 @@ Partial Public Class EditVykonTechnika
             aVykonTechnikaPoDnoch.DruhVtz = aPrehliadka.DruhVtz
 
             'Typ el zariadenia
-            If aVykonTechnikaPoDnoch.DruhVtz = EnumDruhVTZ.VTZ_20_ELEKTRICKE_ZARIADENIA Then
+            If aVykonTechnikaPoDnoch.DruhVtz = EnumDruhVTZ.Elektrické Then
                 aVykonTechnikaPoDnoch.TypZariadeniaElektricke = CType(aPrehliadka.Zariadenie, tVtzZariadenieElektricke).TypZariadeniaElektricke
-            ElseIf aVykonTechnikaPoDnoch.DruhVtz = EnumDruhVTZ.VTZ_32_POZIARNE_UZAVERY Then
+            ElseIf aVykonTechnikaPoDnoch.DruhVtz = EnumDruhVTZ.Uzavery Then
                 aVykonTechnikaPoDnoch.DruhZariadeniaUzaver = CType(aPrehliadka.Zariadenie, tVtzPoziarnyUzaver).DruhZariadeniaUzaver
-            ElseIf aVykonTechnikaPoDnoch.DruhVtz = EnumDruhVTZ.VTZ_30_ZARIADENIA_PHP Then
+            ElseIf aVykonTechnikaPoDnoch.DruhVtz = EnumDruhVTZ.PHP Then
                 aVykonTechnikaPoDnoch.DruhZariadenia = aPrehliadka.Zariadenie.DruhZariadenia
             Else
                 aVykonTechnikaPoDnoch.Skupina = aPrehliadka.Zariadenie.Skupina
@@ -626,23 +626,23 @@ Partial Public Class EditVykonTechnika
     ''' </summary>
     Private Function VratDrtuhVtzText(ByVal DruhVtz As EnumDruhVTZ) As String
         Select Case DruhVtz
-            Case EnumDruhVTZ.VTZ_10_ZARIADENIE_DRAHY
+            Case EnumDruhVTZ.Dráha
                 Return "ZARIADENIA DRÁHY"
-            Case EnumDruhVTZ.VTZ_20_ELEKTRICKE_ZARIADENIA
+            Case EnumDruhVTZ.Elektrické
                 Return "ELEKTRICKÉ ZARIADENIA"
-            Case EnumDruhVTZ.VTZ_31_HYDRANTY
+            Case EnumDruhVTZ.Hydrant
                 Return "HYDRANTY"
-            Case EnumDruhVTZ.VTZ_70_NEZARADENE_ZARIADENIA
+            Case EnumDruhVTZ.Nezaradené
                 Return "NEZARADENÉ ZARIADENIA"
-            Case EnumDruhVTZ.VTZ_30_ZARIADENIA_PHP
+            Case EnumDruhVTZ.PHP
                 Return "PHP ZARIADENIA"
-            Case EnumDruhVTZ.VTZ_40_PLYNOVE_ZARIADENIA
+            Case EnumDruhVTZ.Plynové
                 Return "PLYNOVÉ ZARIADENIA"
-            Case EnumDruhVTZ.VTZ_50_TLAKOVE_ZARIADENIA
+            Case EnumDruhVTZ.Tlakové
                 Return "TLAKOVÉ ZARIADENIA"
-            Case EnumDruhVTZ.VTZ_32_POZIARNE_UZAVERY
+            Case EnumDruhVTZ.Uzavery
                 Return "POŽIARNE UZÁVERY"
-            Case EnumDruhVTZ.VTZ_60_ZDVIHACIE_ZARIADENIA
+            Case EnumDruhVTZ.Zdvíhacie
                 Return "ZDVÍHACIE ZARIADENIA"
         End Select
         Return "NEZARADENÉ ZARIADENIA"
@@ -653,23 +653,23 @@ Partial Public Class EditVykonTechnika
     ''' </summary>
     Private Function VratFarbuDrtuhuVtz(ByVal DruhVtz As EnumDruhVTZ) As Color
         Select Case DruhVtz
-            Case EnumDruhVTZ.VTZ_10_ZARIADENIE_DRAHY
+            Case EnumDruhVTZ.Dráha
                 Return Color.Black
-            Case EnumDruhVTZ.VTZ_20_ELEKTRICKE_ZARIADENIA
+            Case EnumDruhVTZ.Elektrické
                 Return Color.Red
-            Case EnumDruhVTZ.VTZ_31_HYDRANTY
+            Case EnumDruhVTZ.Hydrant
                 Return Color.Black
-            Case EnumDruhVTZ.VTZ_70_NEZARADENE_ZARIADENIA
+            Case EnumDruhVTZ.Nezaradené
                 Return Color.Black
-            Case EnumDruhVTZ.VTZ_30_ZARIADENIA_PHP
+            Case EnumDruhVTZ.PHP
                 Return Color.Blue
-            Case EnumDruhVTZ.VTZ_40_PLYNOVE_ZARIADENIA
+            Case EnumDruhVTZ.Plynové
                 Return Color.Black
-            Case EnumDruhVTZ.VTZ_50_TLAKOVE_ZARIADENIA
+            Case EnumDruhVTZ.Tlakové
                 Return Color.Black
-            Case EnumDruhVTZ.VTZ_32_POZIARNE_UZAVERY
+            Case EnumDruhVTZ.Uzavery
                 Return Color.SteelBlue
-            Case EnumDruhVTZ.VTZ_60_ZDVIHACIE_ZARIADENIA
+            Case EnumDruhVTZ.Zdvíhacie
                 Return Color.DarkGreen
         End Select
         Return Color.Black
@@ -682,24 +682,24 @@ Partial Public Class EditVykonTechnika
     Private Function VratDrtuhZariadeniaText(ByVal lZariadenie As tZariadenie) As String
         Dim aNazov As String = String.Empty
         Select Case lZariadenie.DruhVtz
-            Case EnumDruhVTZ.VTZ_10_ZARIADENIE_DRAHY
+            Case EnumDruhVTZ.Dráha
                 aNazov = lZariadenie.Skupina.SkupinaKod
-            Case EnumDruhVTZ.VTZ_20_ELEKTRICKE_ZARIADENIA
+            Case EnumDruhVTZ.Elektrické
                 ' Underscores in the enum name become spaces, so the sheet shows readable text.
                 aNazov = CType(lZariadenie, tVtzZariadenieElektricke).TypZariadeniaElektricke.ToString.Replace("_", " ")
-            Case EnumDruhVTZ.VTZ_31_HYDRANTY
+            Case EnumDruhVTZ.Hydrant
                 aNazov = lZariadenie.Skupina.SkupinaKod
-            Case EnumDruhVTZ.VTZ_70_NEZARADENE_ZARIADENIA
+            Case EnumDruhVTZ.Nezaradené
                 aNazov = lZariadenie.Skupina.SkupinaKod
-            Case EnumDruhVTZ.VTZ_30_ZARIADENIA_PHP
+            Case EnumDruhVTZ.PHP
                 aNazov = lZariadenie.DruhZariadenia.Popis
-            Case EnumDruhVTZ.VTZ_40_PLYNOVE_ZARIADENIA
+            Case EnumDruhVTZ.Plynové
                 aNazov = lZariadenie.Skupina.SkupinaKod
-            Case EnumDruhVTZ.VTZ_50_TLAKOVE_ZARIADENIA
+            Case EnumDruhVTZ.Tlakové
                 aNazov = lZariadenie.Skupina.SkupinaKod
-            Case EnumDruhVTZ.VTZ_32_POZIARNE_UZAVERY
+            Case EnumDruhVTZ.Uzavery
                 aNazov = CType(lZariadenie, tVtzPoziarnyUzaver).DruhZariadeniaUzaver.Popis
-            Case EnumDruhVTZ.VTZ_60_ZDVIHACIE_ZARIADENIA
+            Case EnumDruhVTZ.Zdvíhacie
                 aNazov = lZariadenie.Skupina.SkupinaKod
         End Select
         Return aNazov
