@@ -50,7 +50,7 @@ Public Class EditWfsSablonyMailov
         BindImageComboBoxEditEnum(BImageComboBoxEditAgenda, GetType(eWfsAgenda), NameOf(tWfsSablonyMailov.Agenda), False)
         ' Without the RALRAREX flag, these three agendas cannot be chosen.
         If Not AplikaciaData.SpolocneAppData.RALRAREX Then
-            BImageComboBoxEditAgenda.OdstranItem(eWfsAgenda.DodavatelPotvrdenaFaktura, eWfsAgenda.DodavatelZamietnutaFaktura, eWfsAgenda.TabulaTyp)
+            BImageComboBoxEditAgenda.OdstranItem(eWfsAgenda.Dodávateľ_potvrdená_faktúra, eWfsAgenda.Dodávateľ_zamietnutá_faktúra, eWfsAgenda.TabulaTyp)
         End If
         BindImageComboBoxEditEnum(BImageComboBoxEditTypSablony, GetType(eWfsTypSablony), NameOf(tWfsSablonyMailov.TypSablony), False)
         BindXpoLookupView(BLookUpEditXnoTypSchvalovania,
@@ -112,10 +112,10 @@ Public Class EditWfsSablonyMailov
                 ' Any agenda not listed here leaves nazov empty and typ Nothing, and SetParams
                 ' is still called with those values.
                 Select Case EditObjectSablonyMailov.Agenda
-                    Case eWfsAgenda.DodavatelPotvrdenaFaktura
+                    Case eWfsAgenda.Dodávateľ_potvrdená_faktúra
                         nazov = "MailyMerge_DodavatelPotvrdenaFaktura"
                         typ = GetType(tWfs)
-                    Case eWfsAgenda.DodavatelZamietnutaFaktura
+                    Case eWfsAgenda.Dodávateľ_zamietnutá_faktúra
                         nazov = "MailyMerge_DodavatelZamietnutaFaktura"
                         typ = GetType(tWfs)
                     Case eWfsAgenda.TabulaTyp
@@ -147,19 +147,19 @@ Public Class EditWfsSablonyMailov
             Dim typ As Type = Nothing
             ' Template kinds not listed reach SetParams with an empty name and a null type.
             Select Case EditObjectSablonyMailov.TypSablony
-                Case eWfsTypSablony.VyzvaNaSchvalenie
+                Case eWfsTypSablony.SablonaVyzva
                     nazov = "MailyMerge_VyzvaNaSchvalenie"
                     typ = GetType(tWfsUkon)
-                Case eWfsTypSablony.OpakovanaVyzvaNaSchvalenie
+                Case eWfsTypSablony.SablonaOpakovanaVyzva
                     nazov = "MailyMerge_OpakovanaVyzvaNaSchvalenie"
                     typ = GetType(tWfsUkon)
-                Case eWfsTypSablony.AutomatickeSchvalenie
+                Case eWfsTypSablony.SablonaAutomatickeSchvalenie
                     nazov = "MailyMerge_AutomatickeSchvalenie"
                     typ = GetType(tWfsUkon)
-                Case eWfsTypSablony.UkoncenieKrokuSchvalovania
+                Case eWfsTypSablony.SablonaUkoncenieKroku
                     nazov = "MailyMerge_UkoncenieKrokuSchvalovania"
                     typ = GetType(tWfsKrok)
-                Case eWfsTypSablony.VyzvaNaSchvalenieDodavatela
+                Case eWfsTypSablony.SablonaSchvalenieDodavatela
                     nazov = "MailyMerge_VyzvaNaSchvalenieDodavatela"
                     typ = GetType(tWfsUkon)
             End Select

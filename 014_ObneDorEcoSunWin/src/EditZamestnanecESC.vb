@@ -25,22 +25,22 @@ Public Class EditZamestnanecESC
 
     Private Sub InitProperties()
 
-        BindXpoTextEdit(BTextEditOSC, tOsoba.OSCPropName)
+        BindXpoTextEdit(BTextEditOSC, NameOf(tOsoba.OSC))
 
         BindXpoLookup(BLookUpEditXpcHS, "Cislo", New ObneDor.Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(tHS)), "HS!", New String() {"Cislo", "Nazov"})
-        BindXpoLookup(BLookUpEditXpcTitul, tOsoba.TitulPropName, New ObneDor.Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(tTitul)), "Titul!", New String() {tOsoba.TitulPropName, "TitulPopis"})
+        BindXpoLookup(BLookUpEditXpcTitul, NameOf(tOsoba.Titul), New ObneDor.Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(tTitul)), "Titul!", New String() {NameOf(tOsoba.Titul), "TitulPopis"})
 
-        BindXpoLookup(BLookUpEditXnoPostovaAdresa, tOsoba.CelaAdresaPropName, CType(EditObject, tOsoba).Adresy, tAdresa.PostovaAdresaPropName & "!", New String() {"Ulica", "Mesto", "PSC"})
-        InitLookUpCol(BLookUpEditXnoPostovaAdresa, tOsoba.AdresyPropName)
+        BindXpoLookup(BLookUpEditXnoPostovaAdresa, NameOf(tAdresa.CelaAdresa), CType(EditObject, tOsoba).Adresy, NameOf(tOsoba.PostovaAdresa) & "!", New String() {"Ulica", "Mesto", "PSC"})
+        InitLookUpCol(BLookUpEditXnoPostovaAdresa, NameOf(tOsoba.Adresy))
 
-        BindXpoTextEdit(BTextEditMeno, tOsoba.MenoPropName)
-        BindXpoTextEdit(BTextEditPriezvisko, tOsoba.PriezviskoPropName)
+        BindXpoTextEdit(BTextEditMeno, NameOf(tOsoba.Meno))
+        BindXpoTextEdit(BTextEditPriezvisko, NameOf(tOsoba.Priezvisko))
 
 
-        BindXpoTextEdit(BTextEditPracaOd, tZamestnanec.PracovnyCasOdPropName)
-        BindXpoTextEdit(BTextEditPracaDo, tZamestnanec.PracovnyCasDoPropName)
-        SpolFun.BindXpoLookup(BLookUpEditXnoPracEmail, "Cislo", CType(EditObject, tOsoba).Maily, tEmail.MailPropName + "!", New String() {"Cislo", tEmail.PopisPropName, tEmail.OsobaMenoPropName}, EditObject, 0)
-        InitLookUpCol(BLookUpEditXnoPracEmail, tOsoba.MailyPropName)
+        BindXpoTextEdit(BTextEditPracaOd, NameOf(tOsoba.PracovnyCasOd))
+        BindXpoTextEdit(BTextEditPracaDo, NameOf(tOsoba.PracovnyCasDo))
+        SpolFun.BindXpoLookup(BLookUpEditXnoPracEmail, "Cislo", CType(EditObject, tOsoba).Maily, NameOf(tOsoba.Mail) + "!", New String() {"Cislo", NameOf(tKomunikacneCislo.Popis), NameOf(tKomunikacneCislo.OsobaMeno)}, EditObject, 0)
+        InitLookUpCol(BLookUpEditXnoPracEmail, NameOf(tOsoba.Maily))
 
         InitPanels()
 
@@ -62,20 +62,20 @@ Public Class EditZamestnanecESC
     Private Sub InitLookUpCol(ByRef bLookUp As bLookUpEditXno, ByVal lPoleTabulky As String)
 
         Select Case lPoleTabulky
-            Case tOsoba.AdresyPropName
+            Case NameOf(tOsoba.Adresy)
                 bLookUp.ChildPanel = UPanelGridAdresy
         End Select
         bLookUp.ParentObject = EditObject
         bLookUp.DetailMember = lPoleTabulky
     End Sub
     Overrides Sub InitPanels()
-        UPanelGridAdresy.InitAsChildEdit(EditObject, tOsoba.AdresyPropName, GetType(EditAdresa), AplikaciaWin, True, Nothing, True)
+        UPanelGridAdresy.InitAsChildEdit(EditObject, NameOf(tOsoba.Adresy), GetType(EditAdresa), AplikaciaWin, True, Nothing, True)
     End Sub
 
     Private Sub EditObject_PoZmeneHodnotyEditObject(sender As XPObjectObneDor, propertyName As String, oldValue As Object, newValue As Object) Handles EditObject.PoZmeneHodnotyEditObject
 
         Select Case propertyName
-            Case tOsoba.PostovaAdresaPropName
+            Case NameOf(tOsoba.PostovaAdresa)
                 ' Adds the newly chosen postal address to the lookup's data source so the editor
                 ' can display it. That data source must be an XPCollection.
                 CType(BLookUpEditXnoPostovaAdresa.Properties.DataSource, DevExpress.Xpo.XPCollection).Add(newValue)

@@ -69,7 +69,7 @@ Public Class EditZariadenieBaseUTZ
             End If
         End If
 
-        BarBackgroundColor = Konstanty.BackColorZariadenie
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorZariadenie
     End Sub
 
 
@@ -101,17 +101,17 @@ Public Class EditZariadenieBaseUTZ
             ' this Nothing.
             DefiniciePrehliadok = Nothing
             Select Case typZariadenia
-                Case EnumDruhUTZ.Dopravne
+                Case EnumDruhUTZ.Dopravné
                     DefiniciePrehliadok = CType(EditObject, tUtzZariadenieDopravne).DefiniciePrehliadok
-                Case EnumDruhUTZ.Elektricke
+                Case EnumDruhUTZ.Elektrické
                     DefiniciePrehliadok = CType(EditObject, tUtzZariadenieElektricke).DefiniciePrehliadok
-                Case EnumDruhUTZ.Plynove
+                Case EnumDruhUTZ.Plynové
                     DefiniciePrehliadok = CType(EditObject, tUtzZariadeniePlynove).DefiniciePrehliadok
-                Case EnumDruhUTZ.Tlakove
+                Case EnumDruhUTZ.Tlakové
                     DefiniciePrehliadok = CType(EditObject, tUtzZariadenieTlakove).DefiniciePrehliadok
-                Case EnumDruhUTZ.Zdvihacie
+                Case EnumDruhUTZ.Zdvíhacie
                     DefiniciePrehliadok = CType(EditObject, tUtzZariadenieZdvihacie).DefiniciePrehliadok
-                Case EnumDruhUTZ.Kontajner
+                Case EnumDruhUTZ.Kontajnery
                     DefiniciePrehliadok = CType(EditObject, tUtzKontajner).DefiniciePrehliadok
             End Select
 
@@ -137,17 +137,17 @@ Public Class EditZariadenieBaseUTZ
                         ' Each type passes its own name string and its own typed
                         ' DefiniciePrehliadok collection.
                         Select Case typZariadenia
-                            Case EnumDruhUTZ.Dopravne
+                            Case EnumDruhUTZ.Dopravné
                                 SpolocneFunkcieUtz.GenerujDefiniciePrehliadok(EditObject, "ZariadenieDopravne", CType(EditObject, tUtzZariadenieDopravne).SkupinaUtz, CType(EditObject, tUtzZariadenieDopravne).DefiniciePrehliadok)
-                            Case EnumDruhUTZ.Elektricke
+                            Case EnumDruhUTZ.Elektrické
                                 SpolocneFunkcieUtz.GenerujDefiniciePrehliadok(EditObject, "ZariadenieElektricke", CType(EditObject, tUtzZariadenieElektricke).SkupinaUtz, CType(EditObject, tUtzZariadenieElektricke).DefiniciePrehliadok)
-                            Case EnumDruhUTZ.Plynove
+                            Case EnumDruhUTZ.Plynové
                                 SpolocneFunkcieUtz.GenerujDefiniciePrehliadok(EditObject, "ZariadeniePlynove", CType(EditObject, tUtzZariadeniePlynove).SkupinaUtz, CType(EditObject, tUtzZariadeniePlynove).DefiniciePrehliadok)
-                            Case EnumDruhUTZ.Tlakove
+                            Case EnumDruhUTZ.Tlakové
                                 SpolocneFunkcieUtz.GenerujDefiniciePrehliadok(EditObject, "ZariadenieTlakove", CType(EditObject, tUtzZariadenieTlakove).SkupinaUtz, CType(EditObject, tUtzZariadenieTlakove).DefiniciePrehliadok)
-                            Case EnumDruhUTZ.Zdvihacie
+                            Case EnumDruhUTZ.Zdvíhacie
                                 SpolocneFunkcieUtz.GenerujDefiniciePrehliadok(EditObject, "ZariadenieZdvihacie", CType(EditObject, tUtzZariadenieZdvihacie).SkupinaUtz, CType(EditObject, tUtzZariadenieZdvihacie).DefiniciePrehliadok)
-                            Case EnumDruhUTZ.Kontajner
+                            Case EnumDruhUTZ.Kontajnery
                                 SpolocneFunkcieUtz.GenerujDefiniciePrehliadok(EditObject, "Kontajner", CType(EditObject, tUtzKontajner).SkupinaUtz, CType(EditObject, tUtzKontajner).DefiniciePrehliadok)
                         End Select
                     End If
@@ -191,15 +191,15 @@ Public Class EditZariadenieBaseUTZ
                         '' Vždy priradíme zamestnancov
                         PraveSkupinyNadriadene = PraveSkupinyNadriadene & ";" & tUzivatelSkupinaZamestnanci.Id
                         ' The same list is written to read, write and delete rights.
-                        EditObjectZariadenie.PravaRead = PraveSkupinyNadriadene
-                        EditObjectZariadenie.PravaWrite = PraveSkupinyNadriadene
-                        EditObjectZariadenie.PravaDelete = PraveSkupinyNadriadene
+                        EditObjectZariadenie.iPravaRead = PraveSkupinyNadriadene
+                        EditObjectZariadenie.iPravaWrite = PraveSkupinyNadriadene
+                        EditObjectZariadenie.iPravaDelete = PraveSkupinyNadriadene
 
                         ''Automaticky pri zmene 
                         For Each tPrehliadka As tUtzPrehliadka In EditObjectZariadenie.UtzPrehliadkyZariadenia
-                            tPrehliadka.PravaRead = PraveSkupinyNadriadene
-                            tPrehliadka.PravaWrite = PraveSkupinyNadriadene
-                            tPrehliadka.PravaDelete = PraveSkupinyNadriadene
+                            tPrehliadka.iPravaRead = PraveSkupinyNadriadene
+                            tPrehliadka.iPravaWrite = PraveSkupinyNadriadene
+                            tPrehliadka.iPravaDelete = PraveSkupinyNadriadene
                         Next
                     End If
                 End If

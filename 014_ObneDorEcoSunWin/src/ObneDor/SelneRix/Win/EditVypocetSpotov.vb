@@ -27,12 +27,12 @@ Public Class EditVypocetSpotov
     ''' <summary>
     ''' XPO queries against EditUnitOfWork. They are recreated before each rebinding.
     ''' </summary>
-    Private dcx_Organizacie As DevExpress.Xpo.XPQuery(Of ObneDor.SelneRix.Data.tOrganizacia)
-    Private dcx_Pripady As DevExpress.Xpo.XPQuery(Of ObneDor.SelneRix.Data.tPripad)
+    Private dcx_Organizacie As DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tOrganizacia)
+    Private dcx_Pripady As DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tPripad)
     Private lOrganizacie As Object = Nothing
     Private lPripady As Object = Nothing
-    Private ParentObject As ObneDor.SelneRix.Data.tPripad
-    Private EditUnitOfWork As ObneDor.SelneRix.Data.UnitOfWorkSelneRix
+    Private ParentObject As ObneDor.EcoSun.Data.tPripad
+    Private EditUnitOfWork As ObneDor.EcoSun.Data.UnitOfWorkEcoSun
 #End Region
 
 #Region " Public "
@@ -82,17 +82,17 @@ Public Class EditVypocetSpotov
         EditUnitOfWork = VolanyPanel.Uow
         ' Takes any existing tVypocetSpotu in the unit of work. Otherwise a new one is created
         ' there, so EditObject is never Nothing below.
-        EditObjectObj = EditUnitOfWork.FindObject(Of ObneDor.SelneRix.Data.tVypocetSpotu)(Nothing)
+        EditObjectObj = EditUnitOfWork.FindObject(Of ObneDor.EcoSun.Data.tVypocetSpotu)(Nothing)
         EditObject = EditObjectObj
-        If EditObject Is Nothing Then EditObject = New ObneDor.SelneRix.Data.tVypocetSpotu(EditUnitOfWork)
+        If EditObject Is Nothing Then EditObject = New ObneDor.EcoSun.Data.tVypocetSpotu(EditUnitOfWork)
         If EditObject IsNot Nothing Then
-            KategoriaObj = EditUnitOfWork.FindObject(GetType(ObneDor.SelneRix.Data.tKategoriaZariadenia), CriteriaOperator.Parse("Nazov = ?", "LED"))
+            KategoriaObj = EditUnitOfWork.FindObject(GetType(ObneDor.EcoSun.Data.tKategoriaZariadenia), CriteriaOperator.Parse("Nazov = ?", "LED"))
             criteriaGrid = CriteriaOperator.Parse("Kategoria = ?", KategoriaObj)
-            NaplnListBox(EditObject, GetType(ObneDor.SelneRix.Data.tZariadenie), "Nazov", "Umiestnenie", "LED", criteriaGrid, BListBoxLED)
+            NaplnListBox(EditObject, GetType(ObneDor.EcoSun.Data.tZariadenie), "Nazov", "Umiestnenie", "LED", criteriaGrid, BListBoxLED)
 
-            KategoriaObj = EditUnitOfWork.FindObject(GetType(ObneDor.SelneRix.Data.tKategoriaZariadenia), CriteriaOperator.Parse("Nazov = ?", "LCD"))
+            KategoriaObj = EditUnitOfWork.FindObject(GetType(ObneDor.EcoSun.Data.tKategoriaZariadenia), CriteriaOperator.Parse("Nazov = ?", "LCD"))
             criteriaGrid = CriteriaOperator.Parse("Kategoria = ?", KategoriaObj)
-            NaplnListBox(EditObject, GetType(ObneDor.SelneRix.Data.tZariadenie), "Nazov", "Umiestnenie", "LCD", criteriaGrid, BListBoxLCD)
+            NaplnListBox(EditObject, GetType(ObneDor.EcoSun.Data.tZariadenie), "Nazov", "Umiestnenie", "LCD", criteriaGrid, BListBoxLCD)
         End If
 
         ' Defaults to the whole previous calendar month. Run on any day of month M, this is day 1
@@ -106,8 +106,8 @@ Public Class EditVypocetSpotov
         datumDo = datumDo.AddDays(-1)
         BDateEditDatumDo.EditValue = datumDo
 
-        dcx_Organizacie = New DevExpress.Xpo.XPQuery(Of ObneDor.SelneRix.Data.tOrganizacia)(EditUnitOfWork)
-        dcx_Pripady = New DevExpress.Xpo.XPQuery(Of ObneDor.SelneRix.Data.tPripad)(EditUnitOfWork)
+        dcx_Organizacie = New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tOrganizacia)(EditUnitOfWork)
+        dcx_Pripady = New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tPripad)(EditUnitOfWork)
 
         ' Keeps only clients whose cases open after the day before datumOd and close before the
         ' day after datumDo. For dates without a time part, that is cases lying wholly inside the
@@ -164,7 +164,7 @@ Public Class EditVypocetSpotov
     ''' Loads the devices matching the criteria into a checked list, sorted by zobrazovaciStlpec1.
     ''' Each entry shows the name followed by the location description.
     ''' </summary>
-    Private Sub NaplnListBox(ByVal XpObj As ObneDor.SelneRix.Data.tVypocetSpotu,
+    Private Sub NaplnListBox(ByVal XpObj As ObneDor.EcoSun.Data.tVypocetSpotu,
                              ByVal Typclasu As System.Type,
                              ByVal zobrazovaciStlpec1 As String, ByVal zobrazovaciStlpec2 As String, ByVal typ As String,
                              ByVal lCriteriaOperatorParse As CriteriaOperator,
@@ -194,9 +194,9 @@ Public Class EditVypocetSpotov
                 UmiestnenieObj = lObjekt.GetMemberValue(zobrazovaciStlpec2)
                 ' The member value is matched against tUmiestnenie.Oid. If nothing matches, the
                 ' entry shows the name alone, without a location.
-                UmiestnenieObj = EditUnitOfWork.FindObject(GetType(ObneDor.SelneRix.Data.tUmiestnenie), CriteriaOperator.Parse("Oid = ?", UmiestnenieObj))
+                UmiestnenieObj = EditUnitOfWork.FindObject(GetType(ObneDor.EcoSun.Data.tUmiestnenie), CriteriaOperator.Parse("Oid = ?", UmiestnenieObj))
                 If UmiestnenieObj IsNot Nothing Then
-                    lUmiestnenie = CType(UmiestnenieObj, ObneDor.SelneRix.Data.tUmiestnenie).Popis
+                    lUmiestnenie = CType(UmiestnenieObj, ObneDor.EcoSun.Data.tUmiestnenie).Popis
                     ' For example, name "A1" with location description "Hall" is shown as "A1
                     ' Hall".
                     zaznam = String.Format("{0} {1}", zaznam, lUmiestnenie)
@@ -257,8 +257,8 @@ Public Class EditVypocetSpotov
         datumOd = CDate(BDateEditDatumOd.EditValue).AddDays(-1)
         datumDo = CDate(BDateEditDatumDo.EditValue).AddDays(1)
 
-        dcx_Organizacie = New DevExpress.Xpo.XPQuery(Of ObneDor.SelneRix.Data.tOrganizacia)(EditUnitOfWork)
-        dcx_Pripady = New DevExpress.Xpo.XPQuery(Of ObneDor.SelneRix.Data.tPripad)(EditUnitOfWork)
+        dcx_Organizacie = New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tOrganizacia)(EditUnitOfWork)
+        dcx_Pripady = New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tPripad)(EditUnitOfWork)
 
         ' Clearing the items drops the user's client checks.
         BCheckedComboBoxEditKlient.Properties.Items.Clear()
@@ -303,7 +303,7 @@ Public Class EditVypocetSpotov
         lOrganizacie = DajZoznamOrganizacii()
 
 
-        dcx_Pripady = New DevExpress.Xpo.XPQuery(Of ObneDor.SelneRix.Data.tPripad)(EditUnitOfWork)
+        dcx_Pripady = New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tPripad)(EditUnitOfWork)
 
         BCheckedComboBoxEditKampan.Properties.Items.Clear()
 
@@ -381,7 +381,7 @@ Public Class EditVypocetSpotov
                 ' counts as checked.
                 If BCheckedComboBoxEditKlient.Text = String.Empty OrElse (BCheckedComboBoxEditKlient.Properties.Items.Count > 0 AndAlso OrganizaciaObj.CheckState) Then
 
-                    OrganizaciaObj = EditUnitOfWork.FindObject(GetType(ObneDor.SelneRix.Data.tOrganizacia), CriteriaOperator.Parse("Nazov = ?", OrganizaciaObj.Value.ToString))
+                    OrganizaciaObj = EditUnitOfWork.FindObject(GetType(ObneDor.EcoSun.Data.tOrganizacia), CriteriaOperator.Parse("Nazov = ?", OrganizaciaObj.Value.ToString))
                     Organizacia = CType(OrganizaciaObj, tOrganizacia)
 
                     For Each PripadObj In BCheckedComboBoxEditKampan.Properties.Items
@@ -389,7 +389,7 @@ Public Class EditVypocetSpotov
                         If BCheckedComboBoxEditKampan.Text = String.Empty OrElse (BCheckedComboBoxEditKampan.Properties.Items.Count > 0 AndAlso PripadObj.CheckState) Then
                             ' Campaigns are looked up by client and description together. The same
                             ' description under two clients gives separate rows.
-                            PripadObj = EditUnitOfWork.FindObject(GetType(ObneDor.SelneRix.Data.tPripad), CriteriaOperator.Parse("Organizacia = ? And Popis = ?", Organizacia, PripadObj.Value.ToString))
+                            PripadObj = EditUnitOfWork.FindObject(GetType(ObneDor.EcoSun.Data.tPripad), CriteriaOperator.Parse("Organizacia = ? And Popis = ?", Organizacia, PripadObj.Value.ToString))
                             If PripadObj IsNot Nothing Then
                                 Pripad = CType(PripadObj, tPripad)
                                 lSucetVysielaniSpolu = 0
@@ -399,7 +399,7 @@ Public Class EditVypocetSpotov
                                     Dim row As System.Data.DataRowView = CType(enumItemClick1.Current(), System.Data.DataRowView)
 
                                     zariadenieOid = row(0)
-                                    zariadenieObj = EditUnitOfWork.FindObject(GetType(ObneDor.SelneRix.Data.tZariadenie), CriteriaOperator.Parse("Oid = ?", zariadenieOid.ToString))
+                                    zariadenieObj = EditUnitOfWork.FindObject(GetType(ObneDor.EcoSun.Data.tZariadenie), CriteriaOperator.Parse("Oid = ?", zariadenieOid.ToString))
                                     If zariadenieObj IsNot Nothing Then
                                         zariadenie = CType(zariadenieObj, tZariadenie)
                                         'Spočíta dĺžku spotov
@@ -582,7 +582,7 @@ Public Class EditVypocetSpotov
                 row = CType(enumItemClick.Current(), System.Data.DataRowView)
 
                 zariadenieOid = row(0)
-                zariadenieObj = EditUnitOfWork.FindObject(GetType(ObneDor.SelneRix.Data.tZariadenie), CriteriaOperator.Parse("Oid = ?", zariadenieOid.ToString))
+                zariadenieObj = EditUnitOfWork.FindObject(GetType(ObneDor.EcoSun.Data.tZariadenie), CriteriaOperator.Parse("Oid = ?", zariadenieOid.ToString))
                 If zariadenieObj IsNot Nothing Then
                     zariadenie = CType(zariadenieObj, tZariadenie)
                     lList.Add(zariadenie.Nazov)
@@ -636,7 +636,7 @@ Public Class EditVypocetSpotov
                 row = CType(enumItemClick1.Current(), System.Data.DataRowView)
 
                 zariadenieOid = row(0)
-                zariadenieObj = EditUnitOfWork.FindObject(GetType(ObneDor.SelneRix.Data.tZariadenie), CriteriaOperator.Parse("Oid = ?", zariadenieOid.ToString))
+                zariadenieObj = EditUnitOfWork.FindObject(GetType(ObneDor.EcoSun.Data.tZariadenie), CriteriaOperator.Parse("Oid = ?", zariadenieOid.ToString))
                 If zariadenieObj IsNot Nothing Then
                     zariadenie = CType(zariadenieObj, tZariadenie)
                     lList.Add(zariadenie.Nazov)
@@ -663,7 +663,7 @@ Public Class EditVypocetSpotov
         Dim lUUID As String = EditUnitOfWork.AplikaciaData.Cesty.TempNewGuid
         Dim lCesta1 As String = IO.Path.Combine(lUUID, "VypocetSpotov.xlsx")
         ' Saved as .xlsx, in the same format the extension names.
-        workbook.SaveDocument(lCesta1, DocumentFormat.OpenXml)
+        workbook.SaveDocument(lCesta1, DevExpress.Spreadsheet.DocumentFormat.OpenXml)
 
         Dim openFileDialog As OpenFileDialog = New OpenFileDialog()
         openFileDialog.InitialDirectory = lUUID
