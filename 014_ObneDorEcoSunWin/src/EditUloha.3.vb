@@ -93,7 +93,7 @@ Partial Public Class EditUloha
             InitializeComponent()
             InitLicense()
 
-            BarBackgroundColor = Konstanty.BackColorUlohy
+            BarBackgroundColor = EcoSun.Data.Konstanty.BackColorUlohy
 
 
             ' Kalendar is only Kalendar here if InitPred has already set it, which happens when

@@ -98,7 +98,7 @@ Partial Public Class EditUloha
 
 	Private Sub EditUloha_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 		If Systemove.IsDesignMode Then Return
-		LayoutControlItem27.Text = Konstanty.STR_Zariadenie
+		LayoutControlItem27.Text = EcoSun.Data.Konstanty.STR_Zariadenie
 		'Robíme tu, aby to nebolo potom, keď sa to nastaví na false, lebo to sa robí aj o nastavení
 		With CType(EditObject, tUloha)
 			' Captured before LoadInitControls, which ticks BCheckDokoncena when Dokoncit is set.
@@ -274,10 +274,10 @@ Partial Public Class EditUloha
 		NastavViditelnostGrup(EditUloha.Pripad IsNot Nothing)
 
 		If AplikaciaData.SpolocneAppData.Pravnik Or AplikaciaData.SpolocneAppData.Bukna Then
-			GroupPripad.Text = AplikaciaData.DajTextPravnik(GroupPripad.Text, Konstanty.STR_Spis)
-			LayoutControlPripadObrazok.Text = AplikaciaData.DajTextPravnik(LayoutControlPripadObrazok.Text, Konstanty.STR_Spis)
-			LayoutControlItem53.Text = AplikaciaData.DajTextPravnik(LayoutControlItem53.Text, Konstanty.STR_Klient)
-			LayoutControlItem24.Text = AplikaciaData.DajTextPravnik(LayoutControlItem24.Text, Konstanty.STR_Klient)
+			GroupPripad.Text = AplikaciaData.DajTextPravnik(GroupPripad.Text, EcoSun.Data.Konstanty.STR_Spis)
+			LayoutControlPripadObrazok.Text = AplikaciaData.DajTextPravnik(LayoutControlPripadObrazok.Text, EcoSun.Data.Konstanty.STR_Spis)
+			LayoutControlItem53.Text = AplikaciaData.DajTextPravnik(LayoutControlItem53.Text, EcoSun.Data.Konstanty.STR_Klient)
+			LayoutControlItem24.Text = AplikaciaData.DajTextPravnik(LayoutControlItem24.Text, EcoSun.Data.Konstanty.STR_Klient)
 		End If
 
 		'Ak sa to robi z kalendara a nova ulohu, tak celý den checkbox nastaví na public

@@ -89,7 +89,7 @@ Partial Public Class EditUlohaN
             InitializeComponent()
             InitLicense()
 
-            BarBackgroundColor = Konstanty.BackColorUlohy
+            BarBackgroundColor = EcoSun.Data.Konstanty.BackColorUlohy
 
             ' Calendar mode needs SchodzkaHelper and control already set, because both the
             ' storages and the default times are read from them.

@@ -55,8 +55,8 @@ Partial Public Class EditUlohaN
         ' For Pravnik or Welnedor, the case and organization captions are reworded through
         ' DajTextPravnik.
         If DirectCast(AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.Pravnik Or DirectCast(AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.Welnedor Then
-            LayoutControlPripadObrazok.Text = DirectCast(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlPripadObrazok.Text, Konstanty.STR_Spis)
-            LayoutControlItem53.Text = DirectCast(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem53.Text, Konstanty.STR_Klient)
+            LayoutControlPripadObrazok.Text = DirectCast(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlPripadObrazok.Text, EcoSun.Data.Konstanty.STR_Spis)
+            LayoutControlItem53.Text = DirectCast(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem53.Text, EcoSun.Data.Konstanty.STR_Klient)
         End If
 
         ' Only new entries opened from the calendar take their times from the scheduler

@@ -186,7 +186,7 @@ Partial Public Class EditZamestnanec
         ' Or evaluates both flags. In either mode the main group is retitled and both maiden-name
         ' items are hidden.
         If CType(Me.AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.Pravnik Or CType(Me.AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.Bukna Then
-            Me.GroupHlavna.Text = CType(Me.AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(Me.GroupHlavna.Text, Konstanty.STR_Kontakt)
+            Me.GroupHlavna.Text = CType(Me.AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(Me.GroupHlavna.Text, EcoSun.Data.Konstanty.STR_Kontakt)
             Me.LayoutControlItemPriezZaSlobodna.Visibility = LayoutVisibility.Never
             Me.LayoutControlItemMenoZaSlobodna.Visibility = LayoutVisibility.Never
         End If

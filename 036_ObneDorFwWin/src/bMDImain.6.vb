@@ -149,7 +149,9 @@ Partial Public Class bMDIMain
     ''' EditForm field of the object's class, then Editokno1 (only if the class has no such field),
     ''' then frmEditCiselnik.
     ''' </summary>
-    Public Overridable Sub SpustEditOknoEditObj(leditObjekt As Object, ByVal Editokno1 As Type, lAplikaciaWin As AplikaciaWin, lOPomocnyObjekt As Object, lEditModOprava As EditMod, ByVal leditObjekttype As Type, Optional ByRef navratobject As XPObjectObneDor = Nothing, Optional pomparam As String = "", Optional lFormParam As FormParam = Nothing, Optional lEditFormType As Type = Nothing, Optional lParentPanel As uPanelGrid = Nothing, Optional in_commit As Boolean = True)
+    Public Overridable Sub SpustEditOknoEditObj(leditObjekt As Object, Optional ByVal Editokno1 As Type = Nothing, Optional lAplikaciaWin As AplikaciaWin = Nothing, Optional lOPomocnyObjekt As Object = Nothing, Optional lEditModOprava As EditMod = EditMod.Oprava, Optional ByVal leditObjekttype As Type = Nothing, Optional ByRef navratobject As XPObjectObneDor = Nothing, Optional pomparam As String = "", Optional lFormParam As FormParam = Nothing, Optional lEditFormType As Type = Nothing, Optional lParentPanel As uPanelGrid = Nothing, Optional in_commit As Boolean = True)
+        ' Callers that name only the record open it in the main window's application.
+        If lAplikaciaWin Is Nothing Then lAplikaciaWin = AplikaciaWin
         Dim luow As UnitOfWorkSun = Activator.CreateInstance(lAplikaciaWin.AplikaciaData.SpolocneAppData.TypUow, {lAplikaciaWin.AplikaciaData})
         Dim lobject As XPObjectObneDor = Nothing
         Dim ledtpar = New EditDetailParametre
