@@ -317,13 +317,15 @@ Public Class _frmEditDetail
         Return True
     End Function
 
-    ''' <summary>Saves as the given way asks; SaveAndClose also closes the form once stored.</summary>
-    Public Sub Save(ByVal TypSave As SavedType)
-        If Uloz(TypSave) AndAlso TypSave = SavedType.SaveAndClose Then
+    ''' <summary>Saves as the given way asks; SaveAndClose also closes the form once stored; True when it was stored (forms override it to add their own steps).</summary>
+    Public Overridable Function Save(ByVal TypSave As SavedType) As Boolean
+        If Not Uloz(TypSave) Then Return False
+        If TypSave = SavedType.SaveAndClose Then
             DialogResult = DialogResult.OK
             If Not Modal Then Close()
         End If
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>Blocks editing: every editor of the form becomes read-only (and the save button off).</summary>
     Public Sub ZakazOpravuNovy(ByVal novy As Boolean, ByVal povolitUlozenie As Boolean)

@@ -74,7 +74,7 @@ namespace DevExpress.XtraLayout
         public Locations TextLocation { get; set; }
         public int TextToControlDistance { get; set; } = 5;
         public TextAlignModeItem TextAlignMode { get; set; }
-        public LayoutVisibility Visibility { get => visibility; set { if (visibility == value) return; visibility = value; Owner?.RequestLayout(); } }
+        public LayoutVisibility Visibility { get => visibility; set { if (visibility == value) return; bool bolo = Visible; visibility = value; Owner?.RequestLayout(); ZmenaViditelnosti(bolo); } }
         public bool Visible => visibility == LayoutVisibility.Always || visibility == LayoutVisibility.OnlyInRuntime;
         public bool IsHidden => !Visible;
         public Point Location { get; set; }
@@ -276,12 +276,12 @@ namespace DevExpress.XtraLayout
         public TabbedGroupPageCollection(TabbedGroup t) { owner = t; }
         public int Count => list.Count;
         public LayoutGroup this[int i] => i >= 0 && i < list.Count ? list[i] : null;
-        public void Add(LayoutGroup g) { if (list.Contains(g)) return; list.Add(g); LayoutGroupItemCollection.SetOwner(g, owner.Owner); owner.Owner?.RequestLayout(); }
+        public void Add(LayoutGroup g) { if (list.Contains(g)) return; list.Add(g); g.ParentTabbedGroup = owner; LayoutGroupItemCollection.SetOwner(g, owner.Owner); owner.Owner?.RequestLayout(); }
         public void AddRange(LayoutGroup[] gs) { foreach (var g in gs) Add(g); }
         public LayoutControlGroup Add() { var g = new LayoutControlGroup(); Add(g); return g; }
         public LayoutControlGroup Add(LayoutControlGroup g) { Add((LayoutGroup)g); return g; }
-        public void Remove(LayoutGroup g) { list.Remove(g); owner.Owner?.RequestLayout(); }
-        public void Insert(int i, LayoutGroup g) { list.Insert(i, g); owner.Owner?.RequestLayout(); }
+        public void Remove(LayoutGroup g) { if (list.Remove(g) && g.ParentTabbedGroup == owner) g.ParentTabbedGroup = null; owner.Owner?.RequestLayout(); }
+        public void Insert(int i, LayoutGroup g) { list.Insert(i, g); g.ParentTabbedGroup = owner; owner.Owner?.RequestLayout(); }
         public int IndexOf(LayoutGroup g) => list.IndexOf(g);
         public IEnumerator<LayoutGroup> GetEnumerator() => list.ToList().GetEnumerator();
         IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
