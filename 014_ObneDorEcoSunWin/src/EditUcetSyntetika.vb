@@ -27,6 +27,11 @@ Public Class EditUcetSyntetika
 
     End Sub
 
+    ''' <summary>The name of the edited account's member a binding names.</summary>
+    Private Shared Function _PROP(ByVal meno As String) As String
+        Return meno
+    End Function
+
     Private Sub InitProperties()
 
         BindXpoTextEdit(BTextEditUcet, _PROP("Ucet"))

@@ -74,7 +74,7 @@ Public Class EditVyberZariadeniaDoSkupiny
                         ' Each item's text is "EvidencneCislo | Nazov | OrganizaciaNazov | Oid".
                         ' The click handlers split it on "|" and parse the fourth field as the
                         ' Oid, so the Oid must stay last at index 3.
-                        BCheckedComboBoxEditZariadenia.Properties.Items.Add(Zariadenie.EvidencneCislo & " | " & Zariadenie.Nazov & " | " & Zariadenie.OrganizaciaNazov & " | " & Zariadenie.Oid, CheckState.Unchecked, True)
+                        BCheckedComboBoxEditZariadenia.Properties.Items.Add(Zariadenie.EvidencneCislo & " | " & Zariadenie.Nazov & " | " & Zariadenie.OrganizaciaNazov & " | " & Zariadenie.Oid.ToString(), CheckState.Unchecked, True)
                     Next
                 ElseIf IsNothing(ctm) Then
                     For Each Zariadenie In (From a In xpQuery
@@ -83,7 +83,7 @@ Public Class EditVyberZariadeniaDoSkupiny
                                      Order By a.Organizacia.Nazov
                                      Select a.EvidencneCislo, a.Nazov,
                                          OrganizaciaNazov = a.Organizacia.Nazov, a.Oid).ToList
-                        BCheckedComboBoxEditZariadenia.Properties.Items.Add(Zariadenie.EvidencneCislo & " | " & Zariadenie.Nazov & " | " & Zariadenie.OrganizaciaNazov & " | " & Zariadenie.Oid, CheckState.Unchecked, True)
+                        BCheckedComboBoxEditZariadenia.Properties.Items.Add(Zariadenie.EvidencneCislo & " | " & Zariadenie.Nazov & " | " & Zariadenie.OrganizaciaNazov & " | " & Zariadenie.Oid.ToString(), CheckState.Unchecked, True)
                     Next
 
                 Else
@@ -96,7 +96,7 @@ Public Class EditVyberZariadeniaDoSkupiny
                                      Order By a.Organizacia.Nazov
                                      Select a.EvidencneCislo, a.Nazov,
                                          OrganizaciaNazov = a.Organizacia.Nazov, a.Oid).ToList
-                        BCheckedComboBoxEditZariadenia.Properties.Items.Add(Zariadenie.EvidencneCislo & " | " & Zariadenie.Nazov & " | " & Zariadenie.OrganizaciaNazov & " | " & Zariadenie.Oid, CheckState.Unchecked, True)
+                        BCheckedComboBoxEditZariadenia.Properties.Items.Add(Zariadenie.EvidencneCislo & " | " & Zariadenie.Nazov & " | " & Zariadenie.OrganizaciaNazov & " | " & Zariadenie.Oid.ToString(), CheckState.Unchecked, True)
                     Next
                 End If
             End If

@@ -44,12 +44,6 @@ Partial Public Class EditZariadenie
 #End Region
 
 #Region "-----Deklaracie objektov-----"
-    ''' <summary>
-    ''' Field initializers run right after MyBase.New, so both panels exist before
-    ''' InitializeComponent and InitProperties.
-    ''' </summary>
-    Private Property panelPlanServisu As New ObneDor.Fw.Win.uPanelGrid
-    Private Property panelGridUlohy As New uPanelGridUloha
 #End Region
 
 #Region "-----Deklaracie premennych-----"

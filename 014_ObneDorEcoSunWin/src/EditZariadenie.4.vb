@@ -12,8 +12,10 @@ Partial Public Class EditZariadenie
 
     End Sub
 
-    Private WithEvents panelPlanServisu As uPanelGrid
-    Private WithEvents panelGridUlohy As uPanelGridUloha
+    ' Declared here once (EditZariadenie.2.vb declared them again); field initializers run right after MyBase.New,
+    ' so both panels exist before InitializeComponent and InitProperties.
+    Private WithEvents panelPlanServisu As New uPanelGrid
+    Private WithEvents panelGridUlohy As New uPanelGridUloha
 
     ''' <summary>
     ''' Availability is recomputed whenever the plan grid gains or loses rows, so adding the first
