@@ -94,7 +94,7 @@ Public Class EditTarifaPravo
     ''' </summary>
     Private Sub NastavUkonEnabled()
 
-        If Not IsNothing(Me.GridPanel) AndAlso Me.GridPanel.GridControl.FocusedView.RowCount > 0 Then
+        If Not IsNothing(Me.GridPanel) AndAlso CType(Me.GridPanel.GridControl.FocusedView, DevExpress.XtraGrid.Views.Grid.GridView).RowCount > 0 Then
             BGridLookUpEditXnoUkon.Enabled = False
             BTextEditPopis.Enabled = False
             BCalcEditCasovyUsek.Enabled = False

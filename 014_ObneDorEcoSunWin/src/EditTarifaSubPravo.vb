@@ -120,7 +120,7 @@ Public Class EditTarifaSubPravo
             ' For a new line, the tariff value is copied from the newest sibling in the parent
             ' collection that has a positive tariff value and is not computed. Sorting by date
             ' descending makes item 0 that newest line.
-            Dim POM As New DevExpress.Xpo.XPCollection(ParentCollection, DevExpress.Data.Filtering.CriteriaOperator.Parse("TarifHodnota>? And Vypocitavany=?", 0, False))
+            Dim POM As New DevExpress.Xpo.XPCollection(CType(ParentCollection, DevExpress.Xpo.XPBaseCollection), DevExpress.Data.Filtering.CriteriaOperator.Parse("TarifHodnota>? And Vypocitavany=?", 0, False))
 
             POM.Sorting.Add(New SortProperty("Datum", DevExpress.Xpo.DB.SortingDirection.Descending))
 

@@ -50,8 +50,8 @@ Public Class EditTlakoveUTZ
     Private Sub InitProperties()
         ' The kind is set before any binding, so the group lookup below, which filters on the same
         ' kind, matches the record being edited.
-        CType(EditObject, tZariadenie).DruhUtz = tZariadenie.EnumDruhuUtz.TlakoveNadoby
-        oPomocnyObjekt = tZariadenie.EnumDruhuUtz.TlakoveNadoby
+        CType(EditObject, tZariadenie).DruhUtz = EnumDruhUTZ.Tlakové
+        oPomocnyObjekt = EnumDruhUTZ.Tlakové
 
         ' Zakladny popis zariadenia
         BTextEditEANEvidencneCislo.Init(EditUnitOfWork, GetType(EcoSun.Data.tZariadenie), "EvidencneCislo")
@@ -64,7 +64,7 @@ Public Class EditTlakoveUTZ
         BindXpoLookup(BLookUpEditXnoSkupina, "SkupinaKod", _
                                              New XPCollectionSun(EditUnitOfWork, _
                                                                 GetType(tSkupinaUtz), _
-                                                                CriteriaOperator.Parse("DruhUtz = ?", CType(tZariadenie.EnumDruhuUtz.TlakoveNadoby, EnumDruhUTZ))),
+                                                                CriteriaOperator.Parse("DruhUtz = ?", CType(EnumDruhUTZ.Tlakové, EnumDruhUTZ))),
                                                                 "SkupinaUtz!", "SkupinaKod", "SkupinaNazov")
         BindXpoDateEdit(BDateEditDatumZaradenia, "DatumZaradenia")
 

@@ -66,14 +66,14 @@ Public Class EditZdvihacieUTZ
     Private Sub InitProperties()
         ' DruhUtz must be set before binding, and it must match the value the group filter below
         ' uses. Otherwise the device could carry a group of another kind.
-        CType(EditObject, tZariadenie).DruhUtz = EnumDruhUTZ.ZdvihaciePracovneZariadenie
-        oPomocnyObjekt = EnumDruhUTZ.ZdvihaciePracovneZariadenie
+        CType(EditObject, tZariadenie).DruhUtz = EnumDruhUTZ.Zdvíhacie
+        oPomocnyObjekt = EnumDruhUTZ.Zdvíhacie
         BTextEditEANEvidencneCislo.Init(EditUnitOfWork, GetType(tZariadenie), tZariadenie.Fields.EvidencneCislo.PropertyName)
         BindXpoTextEdit(Me.BTextEditEANEvidencneCislo, tZariadenie.Fields.EvidencneCislo.PropertyName)
         BindXpoTextEdit(Me.BTextEditNazov, tZariadenie.Fields.Nazov.PropertyName)
         BindXpoTextEdit(Me.BTextEditVyrobneCislo, tZariadenie.Fields.SerioveCislo.PropertyName)
         ' The group list is limited to groups of the same DruhUtz as this form's device.
-        BindXpoLookup(Me.BLookUpEditXnoSkupina, "SkupinaKod", New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaUtz), CriteriaOperator.Parse("DruhUtz = ?", EnumDruhUTZ.ZdvihaciePracovneZariadenie)), "SkupinaUtz!", tSkupinaUtz.Fields.SkupinaKod.PropertyName, tSkupinaUtz.Fields.SkupinaNazov.PropertyName)
+        BindXpoLookup(Me.BLookUpEditXnoSkupina, "SkupinaKod", New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaUtz), CriteriaOperator.Parse("DruhUtz = ?", EnumDruhUTZ.Zdvíhacie)), "SkupinaUtz!", tSkupinaUtz.Fields.SkupinaKod.PropertyName, tSkupinaUtz.Fields.SkupinaNazov.PropertyName)
         BindXpoDateEdit(Me.BDateEditDatumZaradenia, tZariadenieBase.Fields.DatumZaradenia.PropertyName)
         'Organizacia
         BindXpoGridLookup(Me.BGridLookUpEditXnoOrganizacia, tOrganizaciaBase.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOrganizacia)), "Organizacia!", New String() {tOrganizaciaBase.Fields.Nazov.PropertyName, tOrganizacia.Fields.PostovaAdresa.CelaAdresa.PropertyName}, 0)

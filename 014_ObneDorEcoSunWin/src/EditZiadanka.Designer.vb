@@ -27,7 +27,7 @@ Partial Class EditZiadanka
         Me.BSearchLookUpEditXno1View = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.BDateEditDatumDo = New ObneDor.Fw.Win.bDateEdit()
         Me.BDateEditDatumOd = New ObneDor.Fw.Win.bDateEdit()
-        Me.uPanelPrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+        Me.uPanelPrilohy = New uPanelGridFileEcoSun()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BCalcEditSuma = New ObneDor.Fw.Win.bCalcEdit()
         Me.btnPoslatNaSchvalenie = New ObneDor.Fw.Win.bSimpleButton()

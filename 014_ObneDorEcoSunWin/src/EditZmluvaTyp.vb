@@ -36,7 +36,7 @@ Public Class EditZmluvaTyp
 
         BindImageComboBoxEditEnum(BImageComboBoxEditFaktObdobie, GetType(eFakturacneObdobie), "FakturacneObdobie", False)
         ' Null Neplatny counts as valid, so only types flagged true are excluded.
-        BindXpoLookupViewGuid(BLookUpEditXpcTypFa, "KodNazov", GetView(Of tDokladTyp)(CriteriaOperator.Parse("TypPohybu.Tpoh=? and (isnull(Neplatny) OR Neplatny = False)", eTpoh.TypDokladuTPOH_200_Doklady_vstupne_faktury), Nothing),
+        BindXpoLookupViewGuid(BLookUpEditXpcTypFa, "KodNazov", GetView(Of tDokladTyp)(CriteriaOperator.Parse("TypPohybu.Tpoh=? and (isnull(Neplatny) OR Neplatny = False)", eTpoh.VE), Nothing),
                            "TypDokladuFA", {"KodNazov"}, 0)
 
         BindXpoTextEdit(BTextEditMaska, "Maska")

@@ -110,7 +110,7 @@ Partial Public Class EditZmluva
         ' a tZmluvaTyp for editing.
         tZmluvaTyp.EditForm = GetType(EditZmluvaTyp)
         ' A null Neplatny counts as valid, the same as False.
-        BindXpoLookupViewGuid(BLookUpEditXpcTypFa, "KodNazov", GetView(Of tDokladTyp)(CriteriaOperator.Parse("TypPohybu.Tpoh=? and (isnull(Neplatny) OR Neplatny = False)", eTpoh._200_Vydaj_faktura_prijata), Nothing), "TypDokladuFA", {"KodNazov"})
+        BindXpoLookupViewGuid(BLookUpEditXpcTypFa, "KodNazov", GetView(Of tDokladTyp)(CriteriaOperator.Parse("TypPohybu.Tpoh=? and (isnull(Neplatny) OR Neplatny = False)", eTpoh.VE), Nothing), "TypDokladuFA", {"KodNazov"})
         BindXpoGridLookup(BGridLookUpEditXnoTyp, "Nazov", New XPCollectionSun(EditUnitOfWork, GetType(tZmluvaTyp)), "Typ!", {"Nazov"})
 
         ' New and copied contracts may pick only valid customers. An existing contract lists all
