@@ -23,7 +23,7 @@ Public Class parJuDPH
     Private Sub parPU_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Skipped in the designer so that no data is loaded there.
         If Systemove.IsDesignMode = False Then
-            Dim uow As UnitOfWorkEcoSun = DirectCast(Me.aDE(ADE), XpoEcoSun).Uow
+            Dim uow As UnitOfWorkEcoSun = DirectCast(Me.NastaveniaGlobalRocne(ADE), XpoEcoSun).Uow
             Dim vProperties As String() = {"DruhPohybu", "NazovPohybu", "StlpecPohybu"}
 
             ' One view serves every movement lookup except the two overpayment ones, which get
@@ -36,14 +36,14 @@ Public Class parJuDPH
             layKoefKoncorocny.Text = My.Resources.NastaveniaparJuDPHKoeficientKoncorocny & DirectCast(ADE, Fw.Data.AplikaciaData).Rok
             layKoefPriebezny.Text = My.Resources.NastaveniaparJuDPHKoeficientPriebezny & DirectCast(ADE, Fw.Data.AplikaciaData).Rok
 
-            BCalcEditKoeficientP.DataBindings.Add(New Binding("EditValue", Me.aDE(Me.ADE), "KoeficientPriebezny", True))
-            BCalcEditKoeficientK.DataBindings.Add(New Binding("EditValue", Me.aDE(Me.ADE), "KoeficientKoncorocny", True))
-            SpolFun.BindXpoCheckEdit(BCheckEditKoeficientUseknutNaStotiny, "KoeficientUseknutNaStotiny", Me.aDE(Me.ADE))
+            BCalcEditKoeficientP.DataBindings.Add(New Binding("EditValue", Me.NastaveniaGlobalRocne(Me.ADE), "KoeficientPriebezny", True))
+            BCalcEditKoeficientK.DataBindings.Add(New Binding("EditValue", Me.NastaveniaGlobalRocne(Me.ADE), "KoeficientKoncorocny", True))
+            SpolFun.BindXpoCheckEdit(BCheckEditKoeficientUseknutNaStotiny, "KoeficientUseknutNaStotiny", Me.NastaveniaGlobalRocne(Me.ADE))
 
-            SpolFun.BindXpoLookupView(BLookUpEditUcetKoefPrijem, "DruhPohybu", dsPohybPeniaznyDennik, Fw.Win._frmEditDetail.BindProperty("KoeficientPohybPrijem"), vProperties, Me.aDE(Me.ADE), 0, -1, "EditValueObject")
-            SpolFun.BindXpoLookupView(BLookUpEditUcetKoefVydaj, "DruhPohybu", dsPohybPeniaznyDennik, Fw.Win._frmEditDetail.BindProperty("KoeficientPohybVydaj"), vProperties, Me.aDE(Me.ADE), 0, -1, "EditValueObject")
-            SpolFun.BindXpoLookupView(BLookUpEditXpcPohybDPHKoef, "DruhPohybu", dsPohybPeniaznyDennik, Fw.Win._frmEditDetail.BindProperty("KoeficientPohybDPH"), vProperties, Me.aDE(Me.ADE), 0, -1, "EditValueObject")
-            SpolFun.BindXpoLookupView(BLookUpEditAgendaKK, "CisloNazov", dsAgendaPeniaznyDennik, Fw.Win._frmEditDetail.BindProperty("KoeficientAgenda"), pom, Me.aDE(Me.ADE), 0, -1, "EditValueObject")
+            SpolFun.BindXpoLookupView(BLookUpEditUcetKoefPrijem, "DruhPohybu", dsPohybPeniaznyDennik, Fw.Win._frmEditDetail.BindProperty("KoeficientPohybPrijem"), vProperties, Me.NastaveniaGlobalRocne(Me.ADE), 0, -1, "EditValueObject")
+            SpolFun.BindXpoLookupView(BLookUpEditUcetKoefVydaj, "DruhPohybu", dsPohybPeniaznyDennik, Fw.Win._frmEditDetail.BindProperty("KoeficientPohybVydaj"), vProperties, Me.NastaveniaGlobalRocne(Me.ADE), 0, -1, "EditValueObject")
+            SpolFun.BindXpoLookupView(BLookUpEditXpcPohybDPHKoef, "DruhPohybu", dsPohybPeniaznyDennik, Fw.Win._frmEditDetail.BindProperty("KoeficientPohybDPH"), vProperties, Me.NastaveniaGlobalRocne(Me.ADE), 0, -1, "EditValueObject")
+            SpolFun.BindXpoLookupView(BLookUpEditAgendaKK, "CisloNazov", dsAgendaPeniaznyDennik, Fw.Win._frmEditDetail.BindProperty("KoeficientAgenda"), pom, Me.NastaveniaGlobalRocne(Me.ADE), 0, -1, "EditValueObject")
 
 
             ' These three percentages bind to NastaveniaPuGlobal, unlike the other fields, which
@@ -52,9 +52,9 @@ Public Class parJuDPH
             BCalcEditPercentoKrateniaZakladu.DataBindings.Add(New Binding("EditValue", Me.NastaveniaPuGlobal, "KratenieDphPercentoZaklad", True))
             BCalcEditPercentoKrateniaBezZakladu.DataBindings.Add(New Binding("EditValue", Me.NastaveniaPuGlobal, "KratenieDphPercentoBezZakladu", True))
 
-            SpolFun.BindXpoLookupView(BLookUpEditXpcPobytZaklad, "DruhPohybu", dsPohybPeniaznyDennik, Fw.Win._frmEditDetail.BindProperty("KrateniePohybZaklad"), vProperties, Me.aDE(Me.ADE), 0, -1, "EditValueObject")
-            SpolFun.BindXpoLookupView(BLookUpEditXpcPohybDPH, "DruhPohybu", dsPohybPeniaznyDennik, Fw.Win._frmEditDetail.BindProperty("KrateniePohybDPH"), vProperties, Me.aDE(Me.ADE), 0, -1, "EditValueObject")
-            SpolFun.BindXpoLookupView(BLookUpEditXpcPohybBezKrateniaZakladu, "DruhPohybu", dsPohybPeniaznyDennik, Fw.Win._frmEditDetail.BindProperty("KratenieBezZakladuPohyb"), vProperties, Me.aDE(Me.ADE), 0, -1, "EditValueObject")
+            SpolFun.BindXpoLookupView(BLookUpEditXpcPobytZaklad, "DruhPohybu", dsPohybPeniaznyDennik, Fw.Win._frmEditDetail.BindProperty("KrateniePohybZaklad"), vProperties, Me.NastaveniaGlobalRocne(Me.ADE), 0, -1, "EditValueObject")
+            SpolFun.BindXpoLookupView(BLookUpEditXpcPohybDPH, "DruhPohybu", dsPohybPeniaznyDennik, Fw.Win._frmEditDetail.BindProperty("KrateniePohybDPH"), vProperties, Me.NastaveniaGlobalRocne(Me.ADE), 0, -1, "EditValueObject")
+            SpolFun.BindXpoLookupView(BLookUpEditXpcPohybBezKrateniaZakladu, "DruhPohybu", dsPohybPeniaznyDennik, Fw.Win._frmEditDetail.BindProperty("KratenieBezZakladuPohyb"), vProperties, Me.NastaveniaGlobalRocne(Me.ADE), 0, -1, "EditValueObject")
 
             ' For non-VAT payers only the coefficient and reduction percentage items are hidden.
             ' Their bindings above stay in place.
@@ -68,12 +68,12 @@ Public Class parJuDPH
             End If
 
 
-            Dim nastaveniaEcoSunGlobalRocna As tNastaveniaEcoSunGlobalRocna = Me.aDE(Me.ADE)
+            Dim nastaveniaEcoSunGlobalRocna As tNastaveniaEcoSunGlobalRocna = Me.NastaveniaGlobalRocne(Me.ADE)
             SpolFun.BindImageComboBoxEditEnum(BImageComboBoxRozuctovanieUhrad, GetType(eJuVypocetRozuctovaniaUhrad), "VypocetRozuctovaniaUhradJU", nastaveniaEcoSunGlobalRocna, False)
             SpolFun.BindImageComboBoxEditEnum(BImageComboBoxPoradieUhrad, GetType(eJuPoradieRozuctovaniaUhrad), "PoradieRozuctovaniaUhradJU", nastaveniaEcoSunGlobalRocna, False)
 
-            SpolFun.BindXpoLookupView(BLookUpEditPreplatokPrijem, "DruhPohybu", VratPohybyPreplatku(uow, eJUprijmyVydavky.Prijmy), Fw.Win._frmEditDetail.BindProperty("PreplatokPohybPrijem"), vProperties, nastaveniaEcoSunGlobalRocna, 0, -1, "EditValueObject")
-            SpolFun.BindXpoLookupView(BLookUpEditPreplatokVydaj, "DruhPohybu", VratPohybyPreplatku(uow, eJUprijmyVydavky.Vydavky), Fw.Win._frmEditDetail.BindProperty("PreplatokPohybVydaj"), vProperties, nastaveniaEcoSunGlobalRocna, 0, -1, "EditValueObject")
+            SpolFun.BindXpoLookupView(BLookUpEditPreplatokPrijem, "DruhPohybu", VratPohybyPreplatku(uow, eJUprijmyVydavky.PrijmyNezvysujuceZakladDane), Fw.Win._frmEditDetail.BindProperty("PreplatokPohybPrijem"), vProperties, nastaveniaEcoSunGlobalRocna, 0, -1, "EditValueObject")
+            SpolFun.BindXpoLookupView(BLookUpEditPreplatokVydaj, "DruhPohybu", VratPohybyPreplatku(uow, eJUprijmyVydavky.VydavkyNeodpocitatelneOdZakladuDane), Fw.Win._frmEditDetail.BindProperty("PreplatokPohybVydaj"), vProperties, nastaveniaEcoSunGlobalRocna, 0, -1, "EditValueObject")
 
             ' Must run after the enum binding so that EditValue already holds the stored value.
             NastavRozuctovanieUhrad()
@@ -94,7 +94,7 @@ Public Class parJuDPH
         ' Placeholders bind in order: direction, False for DphPohybu, then the two overpayment
         ' columns. A movement passes if its DphPohybu is null or False and its StlpecPohybu is
         ' null or neither of those columns.
-        itmFilterCriteriaPohyby = CriteriaOperator.Parse(itmFilterCriteriaPohybyString, prijemVydaj, False, eJUpohyb.DDD09Preplatkyprijate, eJUpohyb.DDD11PreplatkyVydanesla)
+        itmFilterCriteriaPohyby = CriteriaOperator.Parse(itmFilterCriteriaPohybyString, prijemVydaj, False, eJUpohyb.PreplatkyPrijate_09, eJUpohyb.PreplatkyVydane_11)
         Return Fw.Data.DataSpolFun.GetView(Of tPohybCleneniePenaznyDennik)(uow, itmFilterCriteriaPohyby, Nothing)
     End Function
 
@@ -105,7 +105,7 @@ Public Class parJuDPH
     Private Sub NastavRozuctovanieUhrad() Handles BImageComboBoxRozuctovanieUhrad.EditValueChanged
         ' Equals compares both type and value, so EditValue must hold the enum member, not its
         ' number. Any other value, including Nothing, disables the three controls.
-        Dim neJeUctovatUhrady As Boolean = Equals(BImageComboBoxRozuctovanieUhrad.EditValue, eJuVypocetRozuctovaniaUhrad.NeJeUctovat)
+        Dim neJeUctovatUhrady As Boolean = Equals(BImageComboBoxRozuctovanieUhrad.EditValue, eJuVypocetRozuctovaniaUhrad.Novy)
 
         BImageComboBoxPoradieUhrad.Enabled = neJeUctovatUhrady
         BLookUpEditPreplatokPrijem.Enabled = neJeUctovatUhrady

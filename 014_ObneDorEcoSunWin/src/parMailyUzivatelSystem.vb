@@ -197,7 +197,7 @@ Public Class parMailyUzivatelSystem
             Dim lMailPoslaty As Boolean = MailyEcoSun.Posli(lMailAdresa, String.Empty, String.Empty, MLString.ml_string(2406, "Skúšobná správa"), MLString.ml_string(2407, "Skúšobná správa z programu ObneDor EcoSun.NET"), ObneDor.Fw.Base.eMailyFormatTela.Normal, ObneDor.Fw.Base.eMailySposobOdoslania.FORMULAR, New System.IO.FileInfo() {})
             WaitForStartApp(False, "PS", "ČP", Nothing, New Point(), False)
             If (lMailPoslaty) Then
-                Dim lInfoLogu As MLString = New MLString(MLString.ml_string(2408, "Skúšobný e-mail bol odoslaný."))
+                Dim lInfoLogu As String = MLString.ml_string(2408, "Skúšobný e-mail bol odoslaný.")
                 Oznam(lInfoLogu)
             Else
                 ' Error text is read from the chosen sender. For Outlook it stays empty.
@@ -213,9 +213,9 @@ Public Class parMailyUzivatelSystem
 
                 ' Google failures get an extra hint about signing in again with send permission.
                 If ragSposobOdosielania.EditValue.Equals(CInt(ESposOdos.Google)) Then
-                    Zakaz(New MLString(MLString.ml_string(2409, "Odoslanie skúšobného e-mailu zlyhalo!"), My.Resources.NastaveniaparGlobalneMailyWebChyba, lChybaInfo, MLString.ml_string(6503, "Odhláste sa a znova prihláste do Google účtu. Pri prihlasovaní povoľte aj odosielanie e-mailov, nielen ich čítanie.")))
+                    Zakaz(MLString.ml_string(2409, "Odoslanie skúšobného e-mailu zlyhalo!"), My.Resources.NastaveniaparGlobalneMailyWebChyba, lChybaInfo, MLString.ml_string(6503, "Odhláste sa a znova prihláste do Google účtu. Pri prihlasovaní povoľte aj odosielanie e-mailov, nielen ich čítanie."))
                 Else
-                    Zakaz(New MLString(MLString.ml_string(2409, "Odoslanie skúšobného e-mailu zlyhalo!"), My.Resources.NastaveniaparGlobalneMailyWebChyba, lChybaInfo))
+                    Zakaz(MLString.ml_string(2409, "Odoslanie skúšobného e-mailu zlyhalo!"), My.Resources.NastaveniaparGlobalneMailyWebChyba, lChybaInfo)
                 End If
             End If
         End If

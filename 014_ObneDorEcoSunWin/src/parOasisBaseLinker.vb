@@ -34,7 +34,7 @@ Public Class parOasisBaseLinker
 
         ' ------------------------ Typ Dokladu ------------------------
 
-        xpTypyDokladovObjednavky = New XPCollectionSun(Of tDokladTyp)(uowEco, CriteriaOperator.Parse("TypPohybu.Tpoh = ?", eTpoh.rObjednavkaPrijata), sortKod)
+        xpTypyDokladovObjednavky = New XPCollectionSun(Of tDokladTyp)(uowEco, CriteriaOperator.Parse("TypPohybu.Tpoh = ?", eTpoh.OD_PFV), sortKod)
 
         BTextEditUrl.DataBindings.Add(New Binding("EditValue", NastaveniaOasisGlobal, "BaseLinkerUrl", True))
         BTextEditToken.DataBindings.Add(New Binding("EditValue", NastaveniaOasisGlobal, "BaseLinkerToken", True))

@@ -64,15 +64,15 @@ Public Class parOasisSDS
 
         Dim tatFakturacnaAdresaZvozu() As String =
         {
-            "$" & XpoEcoSun.cNameOsobaAleboAdresa,
-            XpoEcoSun.cNameCelaAdresa,
-            String.Format("{0}.{1}", XpoEcoSun.cNamePrevadzka, XpoEcoSun.cNameIdPrevadzky),
-            String.Format("{0}.{1}", XpoEcoSun.cNamePrevadzka, XpoEcoSun.cNameNazov),
-            String.Format("{0}.{1}", XpoEcoSun.cNameOsoba, XpoEcoSun.cNameCeleMenoBezFunkcie),
-            String.Format("{0}.{1}", XpoEcoSun.cNameStat, XpoEcoSun.cNameStat)
+            "$" & NameOf(tAdresa.OsobaAleboAdresa),
+            NameOf(tAdresa.CelaAdresa),
+            String.Format("{0}.{1}", NameOf(tAdresa.Prevadzka), NameOf(tPrevadzka.IdPrevadzky)),
+            String.Format("{0}.{1}", NameOf(tAdresa.Prevadzka), NameOf(tPrevadzka.Nazov)),
+            String.Format("{0}.{1}", NameOf(tAdresa.Osoba), NameOf(tOsoba.CeleMenoBezFunkcie)),
+            String.Format("{0}.{1}", NameOf(tAdresa.Stat), NameOf(tStat.Stat))
         }
 
-        SpolFun.BindXpoLookupView(BLookUpEditXpcZvozovaAdresa, XpoEcoSun.cNameOsobaAleboAdresa, NastaveniaOasisGlobal.VlastnaOrganizacia.AdresyAll, _frmEditDetail.BindProperty("SdsApiZvozovaAdresa"), tatFakturacnaAdresaZvozu, NastaveniaOasisGlobal, 0, -1, NameOf(bLookUpEditXpc.EditValueObject))
+        SpolFun.BindXpoLookupView(BLookUpEditXpcZvozovaAdresa, NameOf(tAdresa.OsobaAleboAdresa), NastaveniaOasisGlobal.VlastnaOrganizacia.AdresyAll, _frmEditDetail.BindProperty("SdsApiZvozovaAdresa"), tatFakturacnaAdresaZvozu, NastaveniaOasisGlobal, 0, -1, NameOf(bLookUpEditXpc.EditValueObject))
         ' The column index follows the order of tatFakturacnaAdresaZvozu, so reordering that array
         ' moves this caption.
         BLookUpEditXpcZvozovaAdresa.Properties.Columns(1).Caption = My.Resources.NastaveniaparOasisSDSIDPrevadzky

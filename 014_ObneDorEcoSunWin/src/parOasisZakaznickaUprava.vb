@@ -104,7 +104,7 @@ Public Class parOasisZakaznickaUprava
 
         ' Only document types whose movement type is ObjednavkaDosla are offered, sorted by Kod
         ' ascending.
-        Dim typyDokladov As New XPCollection(Of tDokladTyp)(NastaveniaOasisGlobal.Uow, CriteriaOperator.Parse("TypPohybu.Tpoh = ?", eTpoh.ObjednavkaDosla), New SortProperty() {New SortProperty("Kod", DevExpress.Xpo.DB.SortingDirection.Ascending)})
+        Dim typyDokladov As New XPCollection(Of tDokladTyp)(NastaveniaOasisGlobal.Uow, CriteriaOperator.Parse("TypPohybu.Tpoh = ?", eTpoh.OD_PFV), New SortProperty() {New SortProperty("Kod", DevExpress.Xpo.DB.SortingDirection.Ascending)})
         For Each typ As tDokladTyp In typyDokladov
             ' Empty codes and codes containing ';' are left out, because either would corrupt the
             ' ';'-joined value. A code already in the list is not added twice.

@@ -19,18 +19,18 @@ Partial Public Class parPeriferiaDorraTix
     ''' </summary>
     Private Sub parPeriferiaDorraTix_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim XPCollectionSklad As XPCollectionSun = New XPCollectionSun(ParentFormEcoSun.AplikaciaDataEcoSun.Nastavenia.Uow, GetType(tSklad))
-        XPCollectionSklad.DisplayableProperties = String.Format("{0};{1}", tSklad.COLUMNNAME_Cislo, tSklad.COLUMNNAME_Nazov)
-        XPCollectionSklad.Sorting = New SortingCollection(New SortProperty(tSklad.COLUMNNAME_Cislo, DevExpress.Xpo.DB.SortingDirection.Ascending))
+        XPCollectionSklad.DisplayableProperties = String.Format("{0};{1}", NameOf(tSklad.Cislo), NameOf(tSklad.Nazov))
+        XPCollectionSklad.Sorting = New SortingCollection(New SortProperty(NameOf(tSklad.Cislo), DevExpress.Xpo.DB.SortingDirection.Ascending))
 
         Dim XPCollectionSklad1 As XPCollectionSun = New XPCollectionSun(ParentFormEcoSun.AplikaciaDataEcoSun.Nastavenia.Uow, GetType(tSklad))
-        XPCollectionSklad1.DisplayableProperties = String.Format("{0};{1};{2};{3}", tSklad.COLUMNNAME_Cislo, tSklad.COLUMNNAME_Nazov, tSklad.COLUMNNAME_CisloNazov, "Oid")
-        XPCollectionSklad1.Sorting = New SortingCollection(New SortProperty(tSklad.COLUMNNAME_Cislo, DevExpress.Xpo.DB.SortingDirection.Ascending))
+        XPCollectionSklad1.DisplayableProperties = String.Format("{0};{1};{2};{3}", NameOf(tSklad.Cislo), NameOf(tSklad.Nazov), NameOf(tSklad.CisloNazov), "Oid")
+        XPCollectionSklad1.Sorting = New SortingCollection(New SortProperty(NameOf(tSklad.Cislo), DevExpress.Xpo.DB.SortingDirection.Ascending))
 
         '### GUI Prvky databazovych obektov
         BButtonEditAdresar.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixAdresar), True))
 
-        BindImageComboBoxEditEnum(BImageComboBoxEditCena, GetType(eAkaCenaTyp), FieldName_AndroidDorraTixCena, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditKluc, GetType(eKlucovePole), FieldName_AndroidDorraTixKlucovePole, NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditCena, GetType(eAkaCenaTyp), NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixCena), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditKluc, GetType(eKlucovePole), NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixKlucovePole), NastaveniaPocitac, False)
 
         BCheckEditAutomatika.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixAutomatika), True))
         BCheckEditAutomatikaExport.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixAutomatikaExport), True))
@@ -55,18 +55,18 @@ Partial Public Class parPeriferiaDorraTix
         ' warehouse number. The two settings are not interchangeable.
         BCheckedComboBoxEditSklady.Properties.DataSource = XPCollectionSklad1
         BCheckedComboBoxEditSklady.Properties.ValueMember = "Oid"
-        BCheckedComboBoxEditSklady.Properties.DisplayMember = tSklad.COLUMNNAME_CisloNazov
+        BCheckedComboBoxEditSklady.Properties.DisplayMember = NameOf(tSklad.CisloNazov)
         BCheckedComboBoxEditSklady.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixSklady), True))
         ' Makes the check marks match the bound value just added.
         BCheckedComboBoxEditSklady.RefreshEditValue()
 
-        BindImageComboBoxEditEnum(BImageComboBoxEditKartyVP1, GetType(eAndroidDorratixVolitelnePoleKarty), FieldName_AndroidDorraTixVP1Karty, NastaveniaPocitac, False)
-        BindImageComboBoxEditEnum(BImageComboBoxEditKartyVP2, GetType(eAndroidDorratixVolitelnePoleKarty), FieldName_AndroidDorraTixVP2Karty, NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditKartyVP1, GetType(eAndroidDorratixVolitelnePoleKarty), NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixVP1Karty), NastaveniaPocitac, False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditKartyVP2, GetType(eAndroidDorratixVolitelnePoleKarty), NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixVP2Karty), NastaveniaPocitac, False)
 
         ' The code-list checklist is not data-bound. Its state is copied in here and written back
         ' by BindujCiselnikyDoDB.
         BindujCiselnikyZDB()
-        BindujPohyb(BLookUpEditVydajTypDokladu, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypVydaj), eTpoh.Vydaj)
+        BindujPohyb(BLookUpEditVydajTypDokladu, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypVydaj), eTpoh.VE)
         BCheckEditVydajTypDokladuFa.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypVydajFa), True))
 
         BindImageComboBoxEditEnum(BImageComboBoxEditVydajVPH1, GetType(eAndroidDorratixVolitelnePoleHlavicka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPH1Vydaj), NastaveniaPocitac, False)
@@ -75,7 +75,7 @@ Partial Public Class parPeriferiaDorraTix
         BindImageComboBoxEditEnum(BImageComboBoxEditVydajVPP2, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP2Vydaj), NastaveniaPocitac, False)
         BindImageComboBoxEditEnum(BImageComboBoxEditVydajVPP3, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP3Vydaj), NastaveniaPocitac, False)
 
-        BindujPohyb(BLookUpEditPrijemTypDokladu, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypPrijem), eTpoh.Prijem)
+        BindujPohyb(BLookUpEditPrijemTypDokladu, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypPrijem), eTpoh.PE)
         BCheckEditPrijemTypDokladuFa.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypPrijemFa), True))
 
         BindImageComboBoxEditEnum(BImageComboBoxEditPrijemVPH1, GetType(eAndroidDorratixVolitelnePoleHlavicka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPH1Prijem), NastaveniaPocitac, False)
@@ -86,11 +86,11 @@ Partial Public Class parPeriferiaDorraTix
 
         ' Only the order movement has its own warehouse setting. Transfer and inventory have no
         ' invoice checkbox.
-        BindujPohyb(BLookUpEditObjTypDokladu, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypObjD), eTpoh.ObjD)
+        BindujPohyb(BLookUpEditObjTypDokladu, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypObjD), eTpoh.OD_PFV)
         BCheckEditObjTypDokladuPFa.DataBindings.Add(New Binding("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypObjDPFa), True))
 
-        BLookUpEditObjSklad.Properties.DisplayMember = tSklad.COLUMNNAME_Cislo
-        BLookUpEditObjSklad.Properties.ValueMember = tSklad.COLUMNNAME_Cislo
+        BLookUpEditObjSklad.Properties.DisplayMember = NameOf(tSklad.Cislo)
+        BLookUpEditObjSklad.Properties.ValueMember = NameOf(tSklad.Cislo)
         ' OnPropertyChanged writes the warehouse number into the settings as soon as the selection
         ' changes, not only when the editor is validated.
         BLookUpEditObjSklad.DataBindings.Add("EditValue", NastaveniaPocitac, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixSkladObjD), True, DataSourceUpdateMode.OnPropertyChanged)
@@ -102,7 +102,7 @@ Partial Public Class parPeriferiaDorraTix
         BindImageComboBoxEditEnum(BImageComboBoxEditObjVPP2, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP2ObjD), NastaveniaPocitac, False)
         BindImageComboBoxEditEnum(BImageComboBoxEditObjVPP3, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP3ObjD), NastaveniaPocitac, False)
 
-        BindujPohyb(BLookUpEditPrevTypDokladu, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypPrev), eTpoh.Prevod)
+        BindujPohyb(BLookUpEditPrevTypDokladu, NameOf(tNastaveniaEcoSunPocitac.AndroidDorraTixTypPrev), eTpoh.VI)
         BindImageComboBoxEditEnum(BImageComboBoxEditPrevVPH1, GetType(eAndroidDorratixVolitelnePoleHlavicka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPH1Prev), NastaveniaPocitac, False)
         BindImageComboBoxEditEnum(BImageComboBoxEditPrevVPH2, GetType(eAndroidDorratixVolitelnePoleHlavicka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPH2Prev), NastaveniaPocitac, False)
         BindImageComboBoxEditEnum(BImageComboBoxEditPrevVPP1, GetType(eAndroidDorratixVolitelnePolePolozka), NameOf(tNastaveniaEcoSunPocitac.AndroidDorratixVPP1Prev), NastaveniaPocitac, False)

@@ -57,6 +57,9 @@ Public Enum eJUpohyb
     <Description("30 Platba DPH")> PlatbaDPH_30 = 30
     <Description("31 Os. spotreba, Dary, Rezerva, iné")> SpotrebaDaryRezerva_31 = 31
     <Description("32 Sociálny fond - čerpanie")> SocialnyFondCerpanie_32 = 32
+    ' The two overpayment columns (014 parJuDPH keeps them out of the overpayment movement lookups).
+    <Description("09 Preplatky prijaté")> PreplatkyPrijate_09 = 9
+    <Description("11 Preplatky vydané")> PreplatkyVydane_11 = 11
     <Description("Priebežná položka")> PriebeznaPolozka = 40
     <Description("Rozúčtovanie (rozdelenie) položky")> Rozuctovanie = 41
     <Description("Sociálny fond nevykazovaný")> SocialnyFondNevykazovany = 42

@@ -25,6 +25,9 @@ Public NotInheritable Class MailyEcoSun
     ''' <summary>The .eml copy of the last mail sent (empty when copies are not kept).</summary>
     Public Shared Property SuborEml As String = String.Empty
 
+    ''' <summary>The address the last test mail went to (offered again by the next test).</summary>
+    Public Shared Property PoslednaPouzitaTestMailAdresa As String = String.Empty
+
     ''' <summary>
     ''' Reads the mail settings of the data's current user. Returns False when no SMTP server is set.
     ''' </summary>

@@ -244,28 +244,28 @@ Partial Public Class parOasis
         typyDokladov = DajVsetkyTypyDokladov()
 
         BindCheckedComboBoxPreTypDokladu(BCheckedComboBoxEditPovoleneTypyVE, typyDokladov, "PovoleneTypyVE",
-                                         eTpoh.VyskladnenieVydajka)
+                                         eTpoh.VE)
 
         BindCheckedComboBoxPreTypDokladu(BCheckedComboBoxEditPovoleneTypyPE, typyDokladov, "PovoleneTypyPE",
-                                         eTpoh.PrijemkaPrijata)
+                                         eTpoh.PE)
 
         BindCheckedComboBoxPreTypDokladu(BCheckedComboBoxEditPovoleneTypyVI, typyDokladov, "PovoleneTypyVI",
-                                         eTpoh.VyskladnenieInterne)
+                                         eTpoh.VI)
 
         BindCheckedComboBoxPreTypDokladu(BCheckedComboBoxEditPovoleneTypyPI, typyDokladov, "PovoleneTypyPI",
-                                         eTpoh.PrijemkaInterne)
+                                         eTpoh.PI)
 
         BindCheckedComboBoxPreTypDokladu(BCheckedComboBoxEditPovoleneTypyODPFV, typyDokladov, "PovoleneTypyODPFV",
-                                         eTpoh.OdberatelskaFaktura)
+                                         eTpoh.OD_PFV)
 
         BindCheckedComboBoxPreTypDokladu(BCheckedComboBoxEditPovoleneTypyOVPFD, typyDokladov, "PovoleneTypyOVPFD",
-                                         eTpoh.OdberatelskaProforma)
+                                         eTpoh.OV_PFD)
 
         BindCheckedComboBoxPreTypDokladu(BCheckedComboBoxEditPovoleneTypyCP, typyDokladov, "PovoleneTypyCP",
-                                         eTpoh.CenovaPonuka)
+                                         eTpoh.CP)
 
         BindCheckedComboBoxPreTypDokladu(BCheckedComboBoxEditPovoleneTypyCD, typyDokladov, "PovoleneTypyCD",
-                                         eTpoh.ObjednavkaPrijata)
+                                         eTpoh.CD)
 
         'profil váh pre dotykové pokladnice
         If ADE.SpolocneAppDataSelneRix.Zalletec Then
