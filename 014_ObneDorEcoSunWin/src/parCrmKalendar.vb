@@ -100,7 +100,7 @@ Public Class parCrmKalendar
         ' EditValue can be empty, for example before the binding fills it.
         If DataSpolFun.MaHodnotu(BImageComboBoxEditKalendarFarba.EditValue) = False Then Exit Sub
 
-        If CInt(BImageComboBoxEditKalendarFarba.EditValue) = eKalendarFarbaPodla.FarbaVlastnosti Then
+        If CInt(BImageComboBoxEditKalendarFarba.EditValue) = eKalendarFarbaPodla.VlastnehoVyberu Then
             chkVlastneLabely.Enabled = True
         Else
             NastaveniaGlobal.KalendarVlastneLabely = False

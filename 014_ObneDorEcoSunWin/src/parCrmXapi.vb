@@ -81,7 +81,7 @@ Partial Public Class parCrmXapi
     ' If EditValue is Nothing, CType gives the enum member whose value is zero.
     Dim VybrataUstredna As eTypUstredne = CType(Me.BImageComboBoxEditUstredne.EditValue, eTypUstredne)
 
-    Me.BLayoutControlGroupXapi.Visibility = If(VybrataUstredna = eTypUstredne.Xapi, DevExpress.XtraLayout.Utils.LayoutVisibility.Always, DevExpress.XtraLayout.Utils.LayoutVisibility.Never)
+    Me.BLayoutControlGroupXapi.Visibility = If(VybrataUstredna = eTypUstredne._2N, DevExpress.XtraLayout.Utils.LayoutVisibility.Always, DevExpress.XtraLayout.Utils.LayoutVisibility.Never)
     Me.BLayoutControlGroupYeaster.Visibility = If(VybrataUstredna = eTypUstredne.Yeastar, DevExpress.XtraLayout.Utils.LayoutVisibility.Always, DevExpress.XtraLayout.Utils.LayoutVisibility.Never)
     Me.BLayoutControlGroupDaktela.Visibility = If(VybrataUstredna = eTypUstredne.Daktela, DevExpress.XtraLayout.Utils.LayoutVisibility.Always, DevExpress.XtraLayout.Utils.LayoutVisibility.Never)
     ' Any value other than Ziadna shows the tab group, even a value that matches none of the three
@@ -90,7 +90,7 @@ Partial Public Class parCrmXapi
 
     ' Ziadna and unlisted values have no case here, so the selected tab page is left unchanged.
     Select Case VybrataUstredna
-      Case eTypUstredne.Xapi
+      Case eTypUstredne._2N
         Me.BTabbedGroup1.SelectedTabPage = Me.BLayoutControlGroupXapi
       Case eTypUstredne.Yeastar
         Me.BTabbedGroup1.SelectedTabPage = Me.BLayoutControlGroupYeaster

@@ -21,13 +21,13 @@ Public Class parEcoSun
 
   Private Sub parOasis_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-    SpolFun.BindXpoLookup(BLookUpEditVlastnaMena, NameOf(tMena.KodMeny), New XPCollectionSun(ParentFormEcoSun.AplikaciaDataEcoSun.Nastavenia.Uow, GetType(tMena), True), NameOf(tMena.DomacaMena) + "!", {NameOf(tMena.KodMeny)}, NastaveniaGlobal, 0)
+    SpolFun.BindXpoLookup(BLookUpEditVlastnaMena, NameOf(tMena.KodMeny), New XPCollectionSun(ParentFormEcoSun.AplikaciaDataEcoSun.Nastavenia.Uow, GetType(tMena), True), NameOf(tNastaveniaEcoSunGlobal.DomacaMena) + "!", {NameOf(tMena.KodMeny)}, NastaveniaGlobal, 0)
 
     ' The default is written into the setting before binding, so the editor never starts empty.
     If String.IsNullOrEmpty(NastaveniaFwGlobal.CestaPreObrazky) Then
       NastaveniaFwGlobal.CestaPreObrazky = ADE.NastaveniaFw.Global.DefaulCestaPreObrazky
     End If
-    BTextEditPathPict.DataBindings.Add(New Binding("EditValue", NastaveniaFwGlobal, NameOf(NastaveniaFw.Global.CestaPreObrazky), True))
+    BTextEditPathPict.DataBindings.Add(New Binding("EditValue", NastaveniaFwGlobal, NameOf(tNastaveniaGlobal.CestaPreObrazky), True))
     ' Non-administrators still see the path; the designer's black disabled colour keeps it
     ' readable.
     If Not ParentFormEcoSun.AplikaciaDataEcoSun.IsAdminSkupina Then
@@ -41,7 +41,7 @@ Public Class parEcoSun
       ' Only these application types bind PosunutyRok; the others hide the item and leave the
       ' setting untouched.
       Case Fw.Base.eAplikaciaTyp.Pohoda, Fw.Base.eAplikaciaTyp.PohodaSK, Fw.Base.eAplikaciaTyp.Osoby, Fw.Base.eAplikaciaTyp.PohodaDEMO
-        BCheckEditPosunutyRok.DataBindings.Add(New Binding("EditValue", NastaveniaFwGlobal, NameOf(NastaveniaFw.Global.PosunutyRok), True))
+        BCheckEditPosunutyRok.DataBindings.Add(New Binding("EditValue", NastaveniaFwGlobal, NameOf(tNastaveniaGlobal.PosunutyRok), True))
       Case Else
         BLayoutControlItem1.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
     End Select

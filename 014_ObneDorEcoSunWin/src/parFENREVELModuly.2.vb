@@ -296,7 +296,7 @@ Partial Public Class parFENREVELModuly
         ' restores neither setting.
         If chkFENREVELModulyZapozicky.Checked Then
             NastaveniaGlobal.Zakazky = True
-            NastaveniaOasisGlobal.ZakazkyNaPolozkachN = eZakazkyNaPolozkach.Ziadne
+            NastaveniaOasisGlobal.ZakazkyNaPolozkachN = eZakazkyNaPolozkach.naHlavickachDokladov
         End If
 
     End Sub

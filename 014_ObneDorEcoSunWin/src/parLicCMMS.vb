@@ -31,7 +31,7 @@ Public Class parLicCMMS
 
         ' Reset to read-only so that only the unlimited licence type unlocks the field.
         BCalcEditLimit.Properties.ReadOnly = True
-        If Editobject.AppCmmsLicencia = Data.eTypLicencieCMMS.ProfesionalNeobmedzene Then
+        If Editobject.AppCmmsLicencia = Data.eTypLicencieCMMS.Individuálna Then
             BCalcEditLimit.Properties.ReadOnly = False
             BCalcEditLimit.Text = My.Resources.BiNeobmedzenyPocet
         Else

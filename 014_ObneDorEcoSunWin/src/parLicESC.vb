@@ -44,7 +44,7 @@ Public Class parLicESC
         BCalcEditLimit.Properties.ReadOnly = True
         ' For _s11LTL the limit box shows the unlimited text instead of AppEscLimit, and this is
         ' the only case where it is left editable.
-        If Editobject.AppEscLicencia = eTypLicencieESC._s11LTL Then
+        If Editobject.AppEscLicencia = eTypLicencieESC.Individuálna Then
             BCalcEditLimit.Properties.ReadOnly = False
             BCalcEditLimit.Text = My.Resources.BiNeobmedzenyPocet
         Else

@@ -51,7 +51,7 @@ Public Class parLicFENREVEL
         BCalcEditLimit.Properties.ReadOnly = True
         ' A Profesional licence shows the unlimited-count text and unlocks the field. Any other
         ' type shows AppFENREVELLimit read-only.
-        If Editobject.AppFENREVELLicencia = eTypLicencieFENREVEL.Profesional Then
+        If Editobject.AppFENREVELLicencia = eTypLicencieFENREVEL.Individuálna Then
             BCalcEditLimit.Properties.ReadOnly = False
             BCalcEditLimit.Text = My.Resources.BiNeobmedzenyPocet
         Else

@@ -36,7 +36,7 @@ Public Class parLicJU
         BCalcEditLimit.Properties.ReadOnly = True
         ' The limit editor is read-only except for this licence type, where it is unlocked and
         ' shows the resource text instead of AppMELVAVELLimit.
-        If Editobject.AppMELVAVELLicencia = eTypLicencieMELVAVEL.Neobmedzeny Then
+        If Editobject.AppMELVAVELLicencia = eTypLicencieMELVAVEL.Individuálna Then
             BCalcEditLimit.Properties.ReadOnly = False
             BCalcEditLimit.Text = My.Resources.Resources.BiNeobmedzenyPocet
         Else

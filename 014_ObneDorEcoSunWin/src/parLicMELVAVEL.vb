@@ -35,7 +35,7 @@ Public Class parLicMELVAVEL
         BCalcEditLimit.Properties.ReadOnly = True
         ' The limit editor is read-only unless the licence type is Neobmedzena_EKU; then it shows
         ' the unlimited-count text instead of AppMELVAVELLimit.
-        If Me.Editobject.AppMELVAVELLicencia = eTypLicencieMELVAVEL.Neobmedzena_EKU Then
+        If Me.Editobject.AppMELVAVELLicencia = eTypLicencieMELVAVEL.Individuálna Then
             BCalcEditLimit.Properties.ReadOnly = False
             BCalcEditLimit.Text = My.Resources.Resources.BiNeobmedzenyPocet
         Else

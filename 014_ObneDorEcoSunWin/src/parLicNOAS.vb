@@ -89,7 +89,7 @@ Public Class parLicNOAS
         Else
             ' Only this licence type makes the limit editable; any other type shows AppFENREVELLimit as
             ' text.
-            If Me.Editobject.AppFENREVELLicencia = Data.eTypLicencieFENREVEL.eNovaBez3vs4 Then
+            If Me.Editobject.AppFENREVELLicencia = Data.eTypLicencieFENREVEL.Individuálna Then
                 BCalcEditLimit.Properties.ReadOnly = False
                 BCalcEditLimit.Text = My.Resources.BiNeobmedzenyPocet
             Else

@@ -45,7 +45,7 @@ Public Class parLicPU
         ' Read-only by default; only the x4_Neobmedzena_Podnikovy licence type makes the limit
         ' editable, and it then shows the resource text instead of a number.
         Me.BCalcEditLimit.Properties.ReadOnly = True
-        If Me.Editobject.AppMELVAVELLicencia = eTypLicencieMELVAVEL.x4_Neobmedzena_Podnikovy Then
+        If Me.Editobject.AppMELVAVELLicencia = eTypLicencieMELVAVEL.Individuálna Then
             Me.BCalcEditLimit.Properties.ReadOnly = False
             Me.BCalcEditLimit.Text = My.Resources.BiNeobmedzenyPocet
         Else

@@ -44,7 +44,7 @@ Public Class parLicSHOP
         ' Reset on every load so only an unlimited licence leaves the limit editable.
         BCalcEditLimit.Properties.ReadOnly = True
         ' An unlimited licence shows the unlimited text here instead of a number.
-        If (Editobject.AppSHOPLicencia = eTypLicencieSHOP.Neobmedzeny) Then
+        If (Editobject.AppSHOPLicencia = eTypLicencieSHOP.Individuálna) Then
             BCalcEditLimit.Properties.ReadOnly = False
             BCalcEditLimit.Text = My.Resources.BiNeobmedzenyPocet
         Else

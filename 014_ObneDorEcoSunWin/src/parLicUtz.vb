@@ -73,16 +73,16 @@ Public Class parLicUtz
 
         'Ak je typ teréna až potom by malo byt povolené aj meniť počet používateľov
         If Editobject.AppUtzTyp = CType(0, Data.eUtzTypLicApp) Then
-            ComboBoxPocetPouzivatelovUTZ.EditValue = Data.ePocetPouzivatelovUTZ.Jeden
-            Editobject.AppUtzPocet = Data.ePocetPouzivatelovUTZ.Jeden
+            ComboBoxPocetPouzivatelovUTZ.EditValue = Data.ePocetPouzivatelovUTZ._1_používateľ
+            Editobject.AppUtzPocet = Data.ePocetPouzivatelovUTZ._1_používateľ
             ComboBoxPocetPouzivatelovUTZ.Enabled = False
         Else
             If ComboBoxPocetPouzivatelovUTZ.EditValue = 0 Then
-                ComboBoxPocetPouzivatelovUTZ.EditValue = Data.ePocetPouzivatelovUTZ.Desat
-                Editobject.AppUtzPocet = Data.ePocetPouzivatelovUTZ.Desat
-            ElseIf ComboBoxPocetPouzivatelovUTZ.EditValue = Data.ePocetPouzivatelovUTZ.Jeden Then
-                ComboBoxPocetPouzivatelovUTZ.EditValue = Data.ePocetPouzivatelovUTZ.Desat
-                Editobject.AppUtzPocet = Data.ePocetPouzivatelovUTZ.Desat
+                ComboBoxPocetPouzivatelovUTZ.EditValue = Data.ePocetPouzivatelovUTZ.do_10_používateľov
+                Editobject.AppUtzPocet = Data.ePocetPouzivatelovUTZ.do_10_používateľov
+            ElseIf ComboBoxPocetPouzivatelovUTZ.EditValue = Data.ePocetPouzivatelovUTZ._1_používateľ Then
+                ComboBoxPocetPouzivatelovUTZ.EditValue = Data.ePocetPouzivatelovUTZ.do_10_používateľov
+                Editobject.AppUtzPocet = Data.ePocetPouzivatelovUTZ.do_10_používateľov
             End If
         End If
 

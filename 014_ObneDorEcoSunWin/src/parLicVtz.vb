@@ -97,22 +97,22 @@ Partial Public Class parLicVtz
         End If
 
         'Druh VTZ = zadarmo
-        If Editobject.AppVtzTyp = eVtzTypLicApp.vtzZadarmo Then
-            ComboBoxPocetPouzivatelovVTZ.EditValue = ePocetPouzivatelovVTZ.vtzJeden
-            Editobject.AppVtzPocet = ePocetPouzivatelovVTZ.vtzJeden
+        If Editobject.AppVtzTyp = eVtzTypLicApp.Lokálna_verzia Then
+            ComboBoxPocetPouzivatelovVTZ.EditValue = ePocetPouzivatelovVTZ._1_používateľ
+            Editobject.AppVtzPocet = ePocetPouzivatelovVTZ._1_používateľ
             ComboBoxPocetPouzivatelovVTZ.Enabled = False
         Else
             ' For any type other than free, an empty (0) or single-user value is raised to vtzViac
             ' on both the editor and Editobject, so only a free licence keeps one user.
             If ComboBoxPocetPouzivatelovVTZ.EditValue = 0 Then
                 'nastavujem na 10
-                ComboBoxPocetPouzivatelovVTZ.EditValue = ePocetPouzivatelovVTZ.vtzViac
-                Editobject.AppVtzPocet = ePocetPouzivatelovVTZ.vtzViac
+                ComboBoxPocetPouzivatelovVTZ.EditValue = ePocetPouzivatelovVTZ.do_10_používateľov
+                Editobject.AppVtzPocet = ePocetPouzivatelovVTZ.do_10_používateľov
 
-            ElseIf ComboBoxPocetPouzivatelovVTZ.EditValue = ePocetPouzivatelovVTZ.vtzJeden Then
+            ElseIf ComboBoxPocetPouzivatelovVTZ.EditValue = ePocetPouzivatelovVTZ._1_používateľ Then
                 'nastavujem na 10
-                ComboBoxPocetPouzivatelovVTZ.EditValue = ePocetPouzivatelovVTZ.vtzViac
-                Editobject.AppVtzPocet = ePocetPouzivatelovVTZ.vtzViac
+                ComboBoxPocetPouzivatelovVTZ.EditValue = ePocetPouzivatelovVTZ.do_10_používateľov
+                Editobject.AppVtzPocet = ePocetPouzivatelovVTZ.do_10_používateľov
             End If
         End If
 

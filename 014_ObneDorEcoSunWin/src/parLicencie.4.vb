@@ -206,19 +206,19 @@ Partial Public Class parLicencie
                     ' For VTZ, both tables depend on AppVtzTyp as well as on the licence. For
                     ' example, Firma_5_20 with licence 1 gives 5 users and 500 devices.
                     Select Case Editobject.AppVtzTyp
-                        Case eVtzTypLicApp.Demo
+                        Case eVtzTypLicApp.Lokálna_verzia
                             vVsetkyPosiblePOcty = {1, -1, -1, -1}
                             vPocetZar = {10, -1, -1, -1}
-                        Case eVtzTypLicApp.Firma_1_5
+                        Case eVtzTypLicApp.Sieťová_verzia_pre_1_organizáciu
                             vVsetkyPosiblePOcty = {1, 1, 1, 1}
                             vPocetZar = {10, 500, -1, -1}
-                        Case eVtzTypLicApp.Firma_5_20
+                        Case eVtzTypLicApp.Sieťová_verzia_pre_max_5_organizácií
                             vVsetkyPosiblePOcty = {1, 5, 5, 5}
                             vPocetZar = {10, 500, -1, -1}
-                        Case eVtzTypLicApp.Firma_20_40
+                        Case eVtzTypLicApp.Sieťová_verzia_pre_max_30_organizácií
                             vVsetkyPosiblePOcty = {1, 30, 30, 30}
                             vPocetZar = {10, 500, -1, -1}
-                        Case eVtzTypLicApp.Firma_40_viac
+                        Case eVtzTypLicApp.Sieťová_verzia_pre_neobmedzený_počet_organizácií
                             vVsetkyPosiblePOcty = {1, -1, -1, -1}
                             vPocetZar = {10, 500, -1, -1}
                     End Select
@@ -241,19 +241,19 @@ Partial Public Class parLicencie
                 Case eAplikaciaTyp.UTZ
                     Dim vPocetZar() As Integer
                     Select Case Editobject.AppUtzTyp
-                        Case eUtzTypLicApp.Demo
+                        Case eUtzTypLicApp.Lokálna_verzia
                             vVsetkyPosiblePOcty = {1, -1, -1, -1}
                             vPocetZar = {10, -1, -1, -1}
-                        Case eUtzTypLicApp.Firma_1_5
+                        Case eUtzTypLicApp.Sieťová_verzia_pre_1_organizáciu
                             vVsetkyPosiblePOcty = {1, 1, 1, 1}
                             vPocetZar = {10, 500, -1, -1}
-                        Case eUtzTypLicApp.Firma_5_20
+                        Case eUtzTypLicApp.Sieťová_verzia_pre_max_5_organizácií
                             vVsetkyPosiblePOcty = {1, 5, 5, 5}
                             vPocetZar = {10, 500, -1, -1}
-                        Case eUtzTypLicApp.Firma_20_40
+                        Case eUtzTypLicApp.Sieťová_verzia_pre_max_30_organizácií
                             vVsetkyPosiblePOcty = {1, 30, 30, 30}
                             vPocetZar = {10, 500, -1, -1}
-                        Case eUtzTypLicApp.Firma_40_viac
+                        Case eUtzTypLicApp.Sieťová_verzia_pre_neobmedzený_počet_organizácií
                             vVsetkyPosiblePOcty = {1, -1, -1, -1}
                             vPocetZar = {10, 500, -1, -1}
                     End Select

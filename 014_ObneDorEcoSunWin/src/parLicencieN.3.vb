@@ -344,19 +344,19 @@ Partial Class parLicencieN
                     Else
 
                         Select Case Editobject.AppVtzTyp
-                            Case Data.eVtzTypLicApp.Free
+                            Case Data.eVtzTypLicApp.Lokálna_verzia
                                 limity = {1, -1, -1, -1}
                                 limityZar = {10, -1, -1, -1}
-                            Case Data.eVtzTypLicApp.Startup
+                            Case Data.eVtzTypLicApp.Sieťová_verzia_pre_1_organizáciu
                                 limity = {1, 1, 1, 1}
                                 limityZar = {10, 500, -1, -1}
-                            Case Data.eVtzTypLicApp.Standard
+                            Case Data.eVtzTypLicApp.Sieťová_verzia_pre_max_5_organizácií
                                 limity = {1, 5, 5, 5}
                                 limityZar = {10, 500, -1, -1}
-                            Case Data.eVtzTypLicApp.Pro
+                            Case Data.eVtzTypLicApp.Sieťová_verzia_pre_max_30_organizácií
                                 limity = {1, 30, 30, 30}
                                 limityZar = {10, 500, -1, -1}
-                            Case Data.eVtzTypLicApp.Enterprise
+                            Case Data.eVtzTypLicApp.Sieťová_verzia_pre_neobmedzený_počet_organizácií
                                 limity = {1, -1, -1, -1}
                                 limityZar = {10, 500, -1, -1}
                         End Select
@@ -373,19 +373,19 @@ Partial Class parLicencieN
                 Case Fw.Base.eAplikaciaTyp.UTZ
                     Dim limityZar() As Integer = Nothing
                     Select Case Editobject.AppUtzTyp
-                        Case Data.eUtzTypLicApp.Free
+                        Case Data.eUtzTypLicApp.Lokálna_verzia
                             limity = {1, -1, -1, -1}
                             limityZar = {10, -1, -1, -1}
-                        Case Data.eUtzTypLicApp.Startup
+                        Case Data.eUtzTypLicApp.Sieťová_verzia_pre_1_organizáciu
                             limity = {1, 1, 1, 1}
                             limityZar = {10, 500, -1, -1}
-                        Case Data.eUtzTypLicApp.Standard
+                        Case Data.eUtzTypLicApp.Sieťová_verzia_pre_max_5_organizácií
                             limity = {1, 5, 5, 5}
                             limityZar = {10, 500, -1, -1}
-                        Case Data.eUtzTypLicApp.Pro
+                        Case Data.eUtzTypLicApp.Sieťová_verzia_pre_max_30_organizácií
                             limity = {1, 30, 30, 30}
                             limityZar = {10, 500, -1, -1}
-                        Case Data.eUtzTypLicApp.Enterprise
+                        Case Data.eUtzTypLicApp.Sieťová_verzia_pre_neobmedzený_počet_organizácií
                             limity = {1, -1, -1, -1}
                             limityZar = {10, 500, -1, -1}
                     End Select

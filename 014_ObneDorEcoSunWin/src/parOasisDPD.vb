@@ -36,7 +36,7 @@ Public Class parOasisDPD
         SpolFun.BindImageComboBoxEditEnum(BImageComboBoxEditProdukt, GetType(ObneDor.EcoSun.Data.eDpdProduct), "DpdProdukt", NastaveniaOasisGlobal, False)
         ' Must follow the bind call, which fills the items; these three products are then hidden
         ' from the choice.
-        BImageComboBoxEditProdukt.OdstranItem(CType(ObneDor.EcoSun.Data.eDpdProduct.CLASSIC, [Enum]), CType(ObneDor.EcoSun.Data.eDpdProduct.EXPRESS_10_30, [Enum]), CType(ObneDor.EcoSun.Data.eDpdProduct.COD, [Enum]))
+        BImageComboBoxEditProdukt.OdstranItem(CType(ObneDor.EcoSun.Data.eDpdProduct.DPD_Classic, [Enum]))
 
         BCheckEditOstreUrl.DataBindings.Add(New Binding("EditValue", NastaveniaOasisGlobal, "DPDUseProductionUrl", True))
         ' The printer is stored in the per-computer settings, unlike the other fields, which go to

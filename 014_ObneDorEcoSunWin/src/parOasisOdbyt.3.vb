@@ -86,7 +86,7 @@ Partial Public Class parOasisOdbyt
             SetParams(BImageComboBoxEditKredObmOBJ, NastaveniaOasisGlobal, "KreditObmedzenieOBJ", GetType(eKreditObmedzenie))
 
             'Zmena v CZ : Z nazovu typu vystavenej OBJ odstranime slovo zakazky ak je prave " CZ"
-            BImageComboBoxEditKredObmOBJ.PremenujItem(New System.Enum() {eKreditObmedzenie.Neobmedzovat, eKreditObmedzenie.Hotovostne}, New String() {My.Resources.NastaveniaparOasisOdbytNedovolitZaevidovat, My.Resources.NastaveniaparOasisOdbytZaevidovatLenHotovostne})
+            BImageComboBoxEditKredObmOBJ.PremenujItem(New System.Enum() {eKreditObmedzenie.NedovolVystavit, eKreditObmedzenie.VystavitLenHotovostne}, New String() {My.Resources.NastaveniaparOasisOdbytNedovolitZaevidovat, My.Resources.NastaveniaparOasisOdbytZaevidovatLenHotovostne})
 
             SetParams(BImageComboBoxEditKreditNevysporiadaneZalohy, NastaveniaOasisGlobal, "KreditNevysporiadaneZalohy", GetType(eKreditObmedzenieNevysporiadaneZalohy))
             OznacGlobalnePrvky(BLayoutControl1)

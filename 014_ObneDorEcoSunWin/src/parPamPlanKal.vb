@@ -35,10 +35,10 @@ Public Class parPamPlanKal
         If Fw.Base.Systemove.IsDesignMode Then Exit Sub
 
         ' Shift captions come from the enum names, with underscores shown as spaces.
-        LayoutControlItemSmena0.Text = enumDruhSmeny.Flexi.ToString.Replace("_", " ")
-        LayoutControlItemSmena1.Text = enumDruhSmeny.Ranna.ToString.Replace("_", " ")
-        LayoutControlItemSmena2.Text = enumDruhSmeny.Obedzna.ToString.Replace("_", " ")
-        LayoutControlItemSmena3.Text = enumDruhSmeny.Vecerna.ToString.Replace("_", " ")
+        LayoutControlItemSmena0.Text = enumDruhSmeny.Denná_smena.ToString.Replace("_", " ")
+        LayoutControlItemSmena1.Text = enumDruhSmeny.Ranná_smena.ToString.Replace("_", " ")
+        LayoutControlItemSmena2.Text = enumDruhSmeny.Poobedňajšia_smena.ToString.Replace("_", " ")
+        LayoutControlItemSmena3.Text = enumDruhSmeny.Nočná_smena.ToString.Replace("_", " ")
 
         CreateImageList(BImageComboBoxEditFarba0)
         CreateImageList(BImageComboBoxEditFarba1)

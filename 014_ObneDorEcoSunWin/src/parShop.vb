@@ -45,7 +45,7 @@ Public Class parShop
     ''' </summary>
     Private Sub BImageComboBoxEditTypObrazovky_EditValueChanged(sender As Object, e As EventArgs) Handles BImageComboBoxEditTypObrazovky.EditValueChanged
         Select Case CType(BImageComboBoxEditTypObrazovky.EditValue, FiscalEcoSun.eTypObrazovky)
-            Case FiscalEcoSun.eTypObrazovky.BezDotykova
+            Case FiscalEcoSun.eTypObrazovky.Klasicka
                 Me.BLookUpEditXnoDotykProfil.Enabled = False
 
             Case FiscalEcoSun.eTypObrazovky.Dotykova

@@ -214,7 +214,7 @@ Public Class parShopEfox
         Select Case NastaveniaShopPocitac.EFoxTyp
             ' In TCP mode, the server, port, port number and sharing checkbox (Fi1 to Fi4) are
             ' enabled together.
-            Case FiscalEcoSun.eTypEFox.TCP
+            Case FiscalEcoSun.eTypEFox.LAN
                 LayoutControlItemFi1.Enabled = True
                 LayoutControlItemFi2.Enabled = True
                 LayoutControlItemFi3.Enabled = True

@@ -42,7 +42,7 @@ Public Class parShopFiskalPro
         OznacGlobalnePrvky(Me.BLayoutControlMain)
 
         ' Printer switching stays enabled for every fiscal type except FiskalnaTlacDotykovaPOSAlt.
-        Dim fZakazatTlaciarne As Boolean = Not (NastaveniaShopPocitac.FiscalTyp = FiscalEcoSun.eTypFiscal.FiskalnaTlacDotykovaPOSAlt)
+        Dim fZakazatTlaciarne As Boolean = Not (NastaveniaShopPocitac.FiscalTyp = FiscalEcoSun.eTypFiscal.FiskalProAndroid)
         Me.BSimpleButtonTlaciarenInterna.Enabled = fZakazatTlaciarne
         Me.BLayoutControlItemTlaciarenEpsonTM20.Enabled = fZakazatTlaciarne
         Me.BLayoutControlItemTlaciarenBixolon.Enabled = fZakazatTlaciarne
@@ -92,9 +92,9 @@ Public Class parShopFiskalPro
         ' Any fiscal type not listed below keeps this first prefix.
         Dim fPrefix As String = "40-C8-1F"
         Select Case NastaveniaShopPocitac.FiscalTyp
-            Case FiscalEcoSun.eTypFiscal.FiskalnaTlacDotykovaPOS
+            Case FiscalEcoSun.eTypFiscal.FiskalProTX
                 fPrefix = "40-C8-1F"
-            Case FiscalEcoSun.eTypFiscal.FiskalnaTlacDotykovaPOSAlt
+            Case FiscalEcoSun.eTypFiscal.FiskalProAndroid
                 fPrefix = "f4-1a-b0"
         End Select
 
@@ -147,14 +147,14 @@ Public Class parShopFiskalPro
     End Sub
 
     Private Sub BSimpleButtonTlaciarenEpsonTM20_Click(sender As Object, e As EventArgs) Handles BSimpleButtonTlaciarenEpsonTM20.Click
-        ZmenAktivnuTlaciaren(FiscalEcoSun.eTypFiskalProTlaciaren.EpsonTM20, Me.BSimpleButtonTlaciarenEpsonTM20)
+        ZmenAktivnuTlaciaren(FiscalEcoSun.eTypFiskalProTlaciaren.ExtrernaEpsonTM20, Me.BSimpleButtonTlaciarenEpsonTM20)
     End Sub
 
     Private Sub BSimpleButtonTlaciarenBixolon_Click(sender As Object, e As EventArgs) Handles BSimpleButtonTlaciarenBixolon.Click
-        ZmenAktivnuTlaciaren(FiscalEcoSun.eTypFiskalProTlaciaren.Bixolon, Me.BSimpleButtonTlaciarenBixolon)
+        ZmenAktivnuTlaciaren(FiscalEcoSun.eTypFiskalProTlaciaren.ExtrernaBixolon, Me.BSimpleButtonTlaciarenBixolon)
     End Sub
 
     Private Sub BSimpleButtonTlaciarenTM88_Click(sender As Object, e As EventArgs) Handles BSimpleButtonTlaciarenTM88.Click
-        ZmenAktivnuTlaciaren(FiscalEcoSun.eTypFiskalProTlaciaren.EpsonTm88, Me.BSimpleButtonTlaciarenTM88)
+        ZmenAktivnuTlaciaren(FiscalEcoSun.eTypFiskalProTlaciaren.ExtrernaEpsonTM88IV, Me.BSimpleButtonTlaciarenTM88)
     End Sub
 End Class

@@ -77,7 +77,7 @@ Partial Public Class parShopPegas
         Dim txt As String = String.Empty
 
         ' The test runs only for the Pegas_FM type; otherwise the button image is left unchanged.
-        If (NastaveniaShopPocitac.FiscalTyp <> FiscalEcoSun.eTypFiscal.Pegas_FM) Then
+        If (NastaveniaShopPocitac.FiscalTyp <> FiscalEcoSun.eTypFiscal.BowaPegasFM) Then
             Info.Vystraha(My.Resources.NastaveniaparShopPegasVParametrochSHOPNieJeZvolenySpravnyTypFiskalnejTlaciarne)
             Exit Sub
         End If

@@ -74,7 +74,7 @@ Public Class parShopPredaj
         ' Otherwise they come from tPokladna. Both branches use Cislo as the value, so
         ' UhradaPokladna always holds a Cislo.
         If ADE.Licencie.AppJU Then
-            xPCollectionSunPokladna = New XPCollectionSun(ParentFormEcoSun.AplikaciaDataEcoSun.Nastavenia.Uow, GetType(tAgendaPenaznyDennik), CriteriaOperator.Parse("Kod=?", eJUagenda.PokladnaVE))
+            xPCollectionSunPokladna = New XPCollectionSun(ParentFormEcoSun.AplikaciaDataEcoSun.Nastavenia.Uow, GetType(tAgendaPenaznyDennik), CriteriaOperator.Parse("Kod=?", eJUagenda.Pokladna))
             xPCollectionSunPokladna.DisplayableProperties = String.Format("{0};{1}", "Cislo", "Nazov")
             BLookUpEditPokladna.Properties.DisplayMember = "Cislo"
             BLookUpEditPokladna.Properties.ValueMember = "Cislo"

@@ -31,7 +31,7 @@ Public Class parShopUzavierkaDenna
         ' cash journal, otherwise from tPokladna. Both use Cislo as the value, so
         ' UzavierkaDennaPokladna always stores a number.
         If ADE.Licencie.AppJU Then
-            lPagingXPCollectionSun = New XPCollectionSun(ParentFormEcoSun.AplikaciaDataEcoSun.Nastavenia.Uow, GetType(tAgendaPenaznyDennik), DevExpress.Data.Filtering.CriteriaOperator.Parse("Kod=?", eJUagenda.PokladnyDennik))
+            lPagingXPCollectionSun = New XPCollectionSun(ParentFormEcoSun.AplikaciaDataEcoSun.Nastavenia.Uow, GetType(tAgendaPenaznyDennik), DevExpress.Data.Filtering.CriteriaOperator.Parse("Kod=?", eJUagenda.Pokladna))
             lPagingXPCollectionSun.DisplayableProperties = String.Format("{0};{1}", "Cislo", "Nazov")
             BLookUpEditPokladna.Properties.DisplayMember = "Cislo"
             BLookUpEditPokladna.Properties.ValueMember = "Cislo"

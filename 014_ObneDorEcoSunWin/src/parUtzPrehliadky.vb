@@ -156,13 +156,13 @@ Public Class parUtzPrehliadky
             If DataSpolFun.MaHodnotu(hod) Then
                 Typ = CType(hod, enumUdajePrehliadkyUTZ)
                 Select Case Typ
-                    Case enumUdajePrehliadkyUTZ.FullVseobecnePrehliadky
+                    Case enumUdajePrehliadkyUTZ.Prehliadka
                         TitleT = TitleT & "Prehliadka"
-                    Case enumUdajePrehliadkyUTZ.DruhUtz
+                    Case enumUdajePrehliadkyUTZ.Druh_UTZ
                         If Not zariadenieKt Is Nothing Then
                             TitleT = TitleT & zariadenieKt.DruhUtz.ToString
                         End If
-                    Case enumUdajePrehliadkyUTZ.DruhPrehliadky
+                    Case enumUdajePrehliadkyUTZ.Druh_prehliadky
                         ' The definition's values take precedence. The inspection's own values are
                         ' used only when there is no definition.
                         If Not EditObjectPrehliadka.DefiniciaPrehliadky Is Nothing Then
@@ -170,23 +170,23 @@ Public Class parUtzPrehliadky
                         Else
                             If Not EditObjectPrehliadka.DruhPrehliadky Is Nothing Then TitleT = TitleT & EditObjectPrehliadka.DruhPrehliadky.Nazov
                         End If
-                    Case enumUdajePrehliadkyUTZ.VykonavatelPrehliadky
+                    Case enumUdajePrehliadkyUTZ.Vykonávateľ_prehliadky
                         If Not EditObjectPrehliadka.DefiniciaPrehliadky Is Nothing Then
                             If Not EditObjectPrehliadka.DefiniciaPrehliadky.Definicia.VykonavatelPrehliadky Is Nothing Then TitleT = TitleT & EditObjectPrehliadka.DefiniciaPrehliadky.Definicia.VykonavatelPrehliadky.Vykonavatel
                         Else
                             If Not EditObjectPrehliadka.VykonavatelPrehliadky Is Nothing Then TitleT = TitleT & EditObjectPrehliadka.VykonavatelPrehliadky.Vykonavatel
                         End If
-                    Case enumUdajePrehliadkyUTZ.EvidCisloZariadenia
+                    Case enumUdajePrehliadkyUTZ.Evidenčné_číslo_zariadenia
                         If Not zariadenieKt Is Nothing Then TitleT = TitleT & zariadenieKt.EvidencneCislo
-                    Case enumUdajePrehliadkyUTZ.NazovZariadenia
+                    Case enumUdajePrehliadkyUTZ.Názov_zariadenia
                         If Not zariadenieKt Is Nothing Then TitleT = TitleT & zariadenieKt.Nazov
-                    Case enumUdajePrehliadkyUTZ.UtzUzivatel
+                    Case enumUdajePrehliadkyUTZ.Organizácia
                         If Not zariadenieKt Is Nothing AndAlso Not zariadenieKt.Organizacia Is Nothing Then TitleT = TitleT & zariadenieKt.Organizacia.Nazov
                 End Select
                 ' The separator is added even when the field gave no text. With slots 1 and 2 set
                 ' to name and number, the rest unset and " - " as separator, the title is "Pump -
                 ' 123 - ".
-                If Typ <> enumUdajePrehliadkyUTZ.NoveUdaje AndAlso i <> 6 Then
+                If Typ <> enumUdajePrehliadkyUTZ.Nič AndAlso i <> 6 Then
                     TitleT = TitleT & CType(lAplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.UtzOddelovacUdajov
                 End If
             End If

@@ -154,11 +154,11 @@ Public Class parVtzPrehliadky
             ' Slots that MaHodnotu rejects add neither text nor a separator.
             If Fw.Data.DataSpolFun.MaHodnotu(udaj) Then
                 Select Case CType(udaj, enumUdajePrehliadky)
-                    Case enumUdajePrehliadky.Nazov
+                    Case enumUdajePrehliadky.Prehliadka
                         nazov = nazov & My.Resources.ParVtzPrehliadkyPrehliadka
-                    Case enumUdajePrehliadky.DruhVtz
+                    Case enumUdajePrehliadky.Druh_VTZ
                         If EditObjectZariadenie IsNot Nothing Then nazov = nazov & EditObjectZariadenie.DruhVtz.ToString
-                    Case enumUdajePrehliadky.DruhPrehliadky
+                    Case enumUdajePrehliadky.Druh_prehliadky
                         ' When a definition is linked, its type is used instead of the
                         ' inspection's own DruhPrehliadky. Definicia is read without a null check.
                         If EditObjectPrehliadka.DefiniciaPrehliadky IsNot Nothing Then
@@ -170,7 +170,7 @@ Public Class parVtzPrehliadky
                                 nazov = nazov & EditObjectPrehliadka.DruhPrehliadky.Nazov
                             End If
                         End If
-                    Case enumUdajePrehliadky.VykonavatelPrehliadky
+                    Case enumUdajePrehliadky.Vykonávateľ_prehliadky
                         ' Same precedence as the type: the definition's performer wins over the
                         ' inspection's own.
                         If EditObjectPrehliadka.DefiniciaPrehliadky IsNot Nothing Then
@@ -182,11 +182,11 @@ Public Class parVtzPrehliadky
                                 nazov = nazov & EditObjectPrehliadka.VykonavatelPrehliadky.Vykonavatel
                             End If
                         End If
-                    Case enumUdajePrehliadky.EvidencneCislo
+                    Case enumUdajePrehliadky.Evidenčné_číslo_zariadenia
                         If EditObjectZariadenie IsNot Nothing Then nazov = nazov & EditObjectZariadenie.EvidencneCislo
-                    Case enumUdajePrehliadky.Nazov_Zariadenia
+                    Case enumUdajePrehliadky.Názov_zariadenia
                         If EditObjectZariadenie IsNot Nothing Then nazov = nazov & EditObjectZariadenie.Nazov
-                    Case enumUdajePrehliadky.Organizacia
+                    Case enumUdajePrehliadky.Organizácia
                         If EditObjectZariadenie IsNot Nothing Then
                             If EditObjectZariadenie.Organizacia IsNot Nothing Then nazov = nazov & EditObjectZariadenie.Organizacia.Nazov
                         End If

@@ -44,7 +44,7 @@ Partial Public Class parShopTaxIS
                   Info.Zakaz(dovod)
                 End Sub
 
-    If NastaveniaShopPocitac.TaxISTyp <> FiscalSelneRix.eTypTaxIS.PripojenieRas Then
+    If NastaveniaShopPocitac.TaxISTyp <> FiscalSelneRix.eTypTaxIS.RAS Then
       reset(My.Resources.NastaveniaparShopTaxISPlatbyQRKodomJeMoznePouzivatIbaPriTypePripojeniaRAS)
       Exit Sub
     End If
@@ -225,7 +225,7 @@ Partial Public Class parShopTaxIS
   ''' </summary>
   Private Sub KverkomSkontrolujNastaveniaAOdporucPostup()
     Select Case NastaveniaShopPocitac.TaxISTyp
-      Case FiscalSelneRix.eTypTaxIS.ElektronickaPokladnicaLocal
+      Case FiscalSelneRix.eTypTaxIS.USB
         If Systemove.JeRdp() Then
           '1
           Process.Start("https://docs.example/dokumenty/SHOP%20QR%20platby/Scen%C3%A1r%201.pdf")
@@ -234,7 +234,7 @@ Partial Public Class parShopTaxIS
           Process.Start("https://docs.example/dokumenty/SHOP%20QR%20platby/Scen%C3%A1r%202.pdf")
         End If
 
-      Case FiscalSelneRix.eTypTaxIS.PripojenieRas
+      Case FiscalSelneRix.eTypTaxIS.RAS
         If Systemove.JeRdp() Then
           '3
           Process.Start("https://docs.example/dokumenty/SHOP%20QR%20platby/Scen%C3%A1r%203.pdf")

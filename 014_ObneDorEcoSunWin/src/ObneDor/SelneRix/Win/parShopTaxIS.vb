@@ -164,7 +164,7 @@ Partial Public Class parShopTaxIS
         vypniPrvkyAkoNeaktivne.Invoke(posunRozmerRestPortNaLokale, False)
 
         Select Case NastaveniaShopPocitac.TaxISTyp
-            Case FiscalSelneRix.eTypTaxIS.DekstopServiceFiskalnaTlaciaren
+            Case FiscalSelneRix.eTypTaxIS.USB
                 'patchneme to cez vypnutie qr kodu
                 'pri vypadku taxisu by nemusel vyplnat teraz uz neplatny qr kod
                 'toto taktiez odpoveda tomu ze sa bude neposielat
@@ -177,7 +177,7 @@ Partial Public Class parShopTaxIS
 
 
                 vypniPrvkyAkoNeaktivne.Invoke(posunRozmerPortCOM, True)
-            Case FiscalSelneRix.eTypTaxIS.RESTServiceXml
+            Case FiscalSelneRix.eTypTaxIS.RAS
                 vypniPrvkyAkoNeaktivne.Invoke(posunRozmerRestPortNaLokale, True)
         End Select
 
@@ -319,7 +319,7 @@ Partial Public Class parShopTaxIS
         ' Over a remote desktop session the RAS buttons are always disabled, whatever the service
         ' type and server are.
         If Not Systemove.JeRdp() Then
-            If NastaveniaShopPocitac.TaxISTyp = FiscalSelneRix.eTypTaxIS.RESTServiceXml Then
+            If NastaveniaShopPocitac.TaxISTyp = FiscalSelneRix.eTypTaxIS.RAS Then
                 ' An empty server name counts as local, as do "localhost" and this computer's own
                 ' IPv4 address. Only the editor text is lowercased, so the address from
                 ' DajMojuIPv4 must match it as returned.

@@ -171,11 +171,11 @@ Public Class parVtzPrehliadkyV3
             If DataSpolFun.MaHodnotu(NazovPrehliadky) Then
                 Dim enumUdaja As enumUdajePrehliadky = CType(NazovPrehliadky, enumUdajePrehliadky)
                 Select Case enumUdaja
-                    Case enumUdajePrehliadky.NazovPrehliadky
+                    Case enumUdajePrehliadky.Prehliadka
                         nazov &= "Prehliadka"
-                    Case enumUdajePrehliadky.DruhVTZ
+                    Case enumUdajePrehliadky.Druh_VTZ
                         If Zariadenie IsNot Nothing Then nazov &= Zariadenie.DruhVtz.ToString
-                    Case enumUdajePrehliadky.DruhPrehliadky
+                    Case enumUdajePrehliadky.Druh_prehliadky
                         ' When the inspection has a definition, the definition's kind wins, even
                         ' if its kind is null. The inspection's own kind is used only without a
                         ' definition.
@@ -184,7 +184,7 @@ Public Class parVtzPrehliadkyV3
                         Else
                             If EditObjectPrehliadka.DruhPrehliadky IsNot Nothing Then nazov &= EditObjectPrehliadka.DruhPrehliadky.Nazov
                         End If
-                    Case enumUdajePrehliadky.VykonavatelPrehliadky
+                    Case enumUdajePrehliadky.Vykonávateľ_prehliadky
                         ' Same precedence as the kind: the definition's performer, else the
                         ' inspection's own.
                         If EditObjectPrehliadka.DefiniciaPrehliadky IsNot Nothing Then
@@ -192,11 +192,11 @@ Public Class parVtzPrehliadkyV3
                         Else
                             If EditObjectPrehliadka.VykonavatelPrehliadky IsNot Nothing Then nazov &= EditObjectPrehliadka.VykonavatelPrehliadky.Vykonavatel
                         End If
-                    Case enumUdajePrehliadky.EvidencneCislo
+                    Case enumUdajePrehliadky.Evidenčné_číslo_zariadenia
                         If Zariadenie IsNot Nothing Then nazov &= Zariadenie.EvidencneCislo
-                    Case enumUdajePrehliadky.NazovZariadenia
+                    Case enumUdajePrehliadky.Názov_zariadenia
                         If Zariadenie IsNot Nothing Then nazov &= Zariadenie.Nazov
-                    Case enumUdajePrehliadky.NazovOrganizacie
+                    Case enumUdajePrehliadky.Organizácia
                         If Zariadenie IsNot Nothing AndAlso Zariadenie.Organizacia IsNot Nothing Then nazov &= Zariadenie.Organizacia.Nazov
                 End Select
                 ' The separator follows every slot that is set and not PrazdnyUdaj, except slot 6.
@@ -204,7 +204,7 @@ Public Class parVtzPrehliadkyV3
                 ' With slot 1 = NazovPrehliadky, slot 2 = EvidencneCislo, slot 6 = NazovZariadenia
                 ' and separator " / ", the result is "Prehliadka / 123 / Kotol". With slot 6
                 ' unset, it ends in " / ".
-                If enumUdaja <> enumUdajePrehliadky.PrazdnyUdaj AndAlso i <> 6 Then nazov &= CType(lAplikaciaData, AplikaciaDataSelnerix).Nastavenia.Global.VtzOddelovacUdajov
+                If enumUdaja <> enumUdajePrehliadky.Nič AndAlso i <> 6 Then nazov &= CType(lAplikaciaData, AplikaciaDataSelnerix).Nastavenia.Global.VtzOddelovacUdajov
             End If
         Next
         Return nazov
