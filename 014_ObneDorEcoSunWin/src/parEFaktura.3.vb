@@ -26,7 +26,7 @@ Partial Public Class parEFaktura
         SpolFun.BindXpoLookup(BLookUpEditAutoImportTypPreddavkovejFa, "Kod", rkTypaPreddavkovejFa, "Kod", New String() {"Kod", "Nazov"})
 
         Dim rkKarty = New XPCollectionSun(LookupUow, GetType(tKatalog),
-                DevExpress.Data.Filtering.CriteriaOperator.FromLambda(Of tKatalog)(Function(k) k.Charakter = tEnumCharakter.PartneriOdberatelia))
+                DevExpress.Data.Filtering.CriteriaOperator.FromLambda(Of tKatalog)(Function(k) k.Charakter = eCharakterKarty.Neskladová))
         ' Customer cards and warehouses are loaded before binding, so the lookups and the searches
         ' below work on the full list.
         rkKarty.Load()

@@ -255,6 +255,22 @@ Public Module SpolFun
         Naviaz(lEdit, "EditValue", lEditObject, lDataMember)
     End Sub
 
+    ''' <summary>A template picker bound by the template's file name to lDataMember of lEditCollection.</summary>
+    Public Sub BindXpoLookupSablona(ByVal lLookUpEdit As bLookUpEditSablona, ByVal lDataMember As String, ByVal lEditCollection As Object)
+        Naviaz(lLookUpEdit, "EditValueString", lEditCollection, lDataMember)
+    End Sub
+
+    ''' <summary>Fills a lookup with plain values (the list's items shown as they are) and binds the chosen value to
+    ''' lDataMember of lEditCollection.</summary>
+    Public Sub BindXpoLookupList(ByVal lLookUpEdit As Object, ByVal lZoznam As IEnumerable, ByVal lDataMember As String, ByVal lEditCollection As Object)
+        Dim p = LookUpVlastnosti(lLookUpEdit)
+        If p Is Nothing Then Return
+        p.DataSource = If(lZoznam Is Nothing, New List(Of Object), lZoznam.Cast(Of Object).ToList())
+        p.DisplayMember = ""
+        p.ValueMember = ""
+        Naviaz(lLookUpEdit, "EditValue", lEditCollection, lDataMember)
+    End Sub
+
     ''' <summary>Removes every binding of the control.</summary>
     Public Sub ZrusBinding(ByVal ctrl As Control)
         ctrl.DataBindings.Clear()

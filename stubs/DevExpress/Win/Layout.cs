@@ -405,6 +405,7 @@ namespace DevExpress.XtraLayout
         public virtual void RestoreLayoutFromXml(string xmlFile)
         {
             if (!System.IO.File.Exists(xmlFile)) return;
+            if (!RaiseBeforeLoadLayout()) return;
             try
             {
                 foreach (var e in System.Xml.Linq.XElement.Load(xmlFile).Elements("Item"))

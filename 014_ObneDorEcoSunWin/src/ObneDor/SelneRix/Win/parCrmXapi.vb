@@ -65,7 +65,7 @@ Partial Public Class parCrmXapi
     ''' confirmed.
     ''' </summary>
     Public Overrides Function Validator() As Boolean
-        Me.ParentFormSelneRix.AplikaciaDataSelneRix.Nastavenia.Global.CrmXapiServer = Me.BTextEditXapiServer.Text
+        Me.ParentFormEcoSun.AplikaciaDataEcoSun.Nastavenia.Global.CrmXapiServer = Me.BTextEditXapiServer.Text
         Return True
     End Function
 

@@ -106,7 +106,7 @@ Partial Public Class parEFaktura
             .Invoke(BEmptySpaceItemZaregistrujeteMaPrveho, "Zaregistrujete ma 1.1.2027 do ostrej siete?", "")
         End With
         ' This item was built with an empty link, so this is its only click handler.
-        AddHandler BEmptySpaceItemZaregistrujeteMaPrveho.Click, Sub() Pridaj1000EUR()
+        AddHandler BEmptySpaceItemZaregistrujeteMaPrveho.Click, Sub() SkontrolujCiMaPrvehoZaregistrujete()
 
         ' Zoznam všetkých global prvkov
         OznacGlobalnePrvky(BLayoutControlMain)
@@ -126,7 +126,7 @@ Partial Public Class parEFaktura
     Private Sub InicializujSchvalovanie()
         ' While a layout restore is pending, work is deferred. The posted restore calls this again
         ' after clearing the flag.
-        If Fw.Base.Systemove.IsDesignMode = True OrElse ParentFormSelneRix Is Nothing OrElse ObnovujemLayoutSchvalovania = True Then
+        If Fw.Base.Systemove.IsDesignMode = True OrElse ParentFormEcoSun Is Nothing OrElse ObnovujemLayoutSchvalovania = True Then
             Exit Sub
         End If
         ' The settings object and its Changed handler are set up once, so repeated calls from Load
@@ -144,7 +144,7 @@ Partial Public Class parEFaktura
             ' agenda EfakturaPrijemcaSchvalovanie.
             Dim xpcTyp = New Fw.Data.XPCollectionSun(NastaveniaOasisGlobal.Uow,
                                                      GetType(tWfsTyp),
-                                                     DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?", NameOf(tWfsTyp.Agenda)), eWfsAgenda.EfakturaPrijemcaSchvalovanie))
+                                                     DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?", NameOf(tWfsTyp.Agenda)), eWfsAgenda.eFaktúryDošlé))
             Fw.Win.SpolFun.BindXpoLookup(BLookUpEditTypSchvalovania, NameOf(tWfsTyp.Nazov), xpcTyp, "eFakturaTypSchvalovania!", {NameOf(tWfsTyp.Nazov)}, NastaveniaOasisGlobal)
         End If
     End Sub

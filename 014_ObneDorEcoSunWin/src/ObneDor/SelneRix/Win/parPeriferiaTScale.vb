@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 
 Namespace Global.ObneDor.SelneRix.Win
 Public Class parPeriferiaTScale
-    Public Sub New(ByVal lParamParSelneRix As ObneDor.SelneRix.Win.ParamParSelneRix)
+    Public Sub New(ByVal lParamParSelneRix As ParamParSelneRix)
         MyBase.New(lParamParSelneRix)
         ' Wywouje jdro projektanta.
         InitializeComponent()

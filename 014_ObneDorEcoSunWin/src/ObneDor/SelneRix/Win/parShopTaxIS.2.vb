@@ -131,7 +131,7 @@ Partial Public Class parShopTaxIS
       Dim vlozParameterDoWebConfig = Sub(hodnota As String)
                                        ' The key is taken from the key attribute. For example,
                                        ' <add key="DIC" value="123"/> gives "DIC".
-                                       Dim kluc As String = Text.RegularExpressions.Regex.Match(hodnota, "key=""(?<nazovKluca>[^""]+)""").Groups("nazovKluca").Value
+                                       Dim kluc As String = System.Text.RegularExpressions.Regex.Match(hodnota, "key=""(?<nazovKluca>[^""]+)""").Groups("nazovKluca").Value
 
                                        If kluc.IsEmpty Then
                                          Throw New ArgumentException(My.Resources.NastaveniaparShopTaxISNepodariloSaZistitNazovKlucaZParametra & hodnota)
@@ -141,7 +141,7 @@ Partial Public Class parShopTaxIS
                                          ' "$" is doubled because the replacement text reads "$1"
                                          ' as a group reference. A password "a$1b" is written as
                                          ' typed only after this doubling.
-                                         celyObsahWebConfig = Text.RegularExpressions.Regex.Replace(celyObsahWebConfig, "<add key=""" & Text.RegularExpressions.Regex.Escape(kluc) & """ value="".*""/>", hodnota.Replace("$", "$$"))
+                                         celyObsahWebConfig = System.Text.RegularExpressions.Regex.Replace(celyObsahWebConfig, "<add key=""" & System.Text.RegularExpressions.Regex.Escape(kluc) & """ value="".*""/>", hodnota.Replace("$", "$$"))
                                        Else
                                          Dim pridany As Boolean = False
                                          For Each vet As String In webConfigObsah

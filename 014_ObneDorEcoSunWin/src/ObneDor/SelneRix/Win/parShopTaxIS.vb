@@ -113,7 +113,7 @@ Partial Public Class parShopTaxIS
 
         AddHandler SimpleLabelItemPayMeLink.Click, Sub() Process.Start("https://www.payme.sk/")
         AddHandler BEmptySpaceItemKverkomDocsLink.Click, Sub() Process.Start("https://www.vendor.example/dokumenty/SHOP%20QR%20platby/Platby%20QR%20k%C3%B3dom%20v%20module%20SHOP.pdf")
-        AddHandler BEmptySpaceItemKverkomSkocitNaCastDokumentaciePodlaMojichNastaveni.Click, Sub() KverkomPoznamka()
+        AddHandler BEmptySpaceItemKverkomSkocitNaCastDokumentaciePodlaMojichNastaveni.Click, Sub() KverkomSkontrolujNastaveniaAOdporucPostup()
 
         ' This must be set before the call below, or NastavEnabledRasBtns returns at once and the
         ' RAS buttons keep their designer state.
