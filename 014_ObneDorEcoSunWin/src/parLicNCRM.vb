@@ -18,8 +18,8 @@ Public Class parLicNCRM
     ''' Never rejects input; it only flags a module change and rechecks the CRM licences.
     ''' </summary>
     Public Overrides Function Validator() As Boolean
-        ParentForm.ZmenaModulov = True
-        ParentForm.PreverLicencie(False, eAplikaciaTyp.CRM)
+        parentParamForm.ZmenaModulov = True
+        parentParamForm.PreverLicencie(False, eAplikaciaTyp.CRM)
         Return True
     End Function
 
@@ -51,8 +51,8 @@ Public Class parLicNCRM
 
     Private Sub AktualizujBlokovane()
         ' Blocked applications are listed only in standard mode; any other mode clears the text.
-        If ParentForm.RezimOknaParametrov = eTypOknaParametrov.Standardne Then
-            BLinkLabel1.Text = ParametreBase.DajTextBlokovaniaApp(eAplikaciaTyp.CRM, ParentForm.AplikaciaData)
+        If parentParamForm.RezimOknaParametrov = eTypOknaParametrov.Standardne Then
+            BLinkLabel1.Text = ParametreBase.DajTextBlokovaniaApp(eAplikaciaTyp.CRM, parentParamForm.AplikaciaData)
         Else
             BLinkLabel1.Text = ""
         End If

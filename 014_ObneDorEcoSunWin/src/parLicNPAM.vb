@@ -38,7 +38,7 @@ Public Class parLicNPAM
         NastavViditelnostModulov(False, NastaveniaLicencie)
         ' Editobject is only set by NastavViditelnostModulov on the line above, so the limit must
         ' be bound after that call.
-        BindXpoTextEdit(Editobject, BCalcEditLimit, "AppPamLimit")
+        ParametreBase.BindXpoTextEdit(Editobject, BCalcEditLimit, "AppPamLimit")
         AktualizujBlokovane()
         BCalcEditLimit.Properties.ReadOnly = LicencieReadOnly
     End Sub
@@ -46,7 +46,7 @@ Public Class parLicNPAM
     Private Sub AktualizujBlokovane()
 
         If parentParamForm.RezimOknaParametrov = eTypOknaParametrov.Standardne Then
-            Me.BLinkLabel1.Text = DajTextBlokovaniaApp(ObneDor.Fw.Base.eAplikaciaTyp.npam, parentParamForm.AplikaciaData)
+            Me.BLinkLabel1.Text = ParametreBase.DajTextBlokovaniaApp(ObneDor.Fw.Base.eAplikaciaTyp.npam, parentParamForm.AplikaciaData)
         Else
             ' Outside the standard window mode, no blocking notice is shown.
             Me.BLinkLabel1.Text = String.Empty

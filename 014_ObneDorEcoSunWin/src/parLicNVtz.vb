@@ -36,7 +36,7 @@ Public Class parLicNVtz
 
         ' Editobject must already be set by the call above, because both editors bind to it.
         ParametreBase.BindXpoTextEdit(Editobject, Me.BCalcEditPocet, "AppVtzPocetN")
-        Me.SetParams(Of Fw.Win.bImageComboBoxEdit)(Me.ComboBoxVTZTyp, Editobject, "AppVtzTypN", GetType(ObneDor.EcoSun.Data.eVtzTypLicAppN))
+        Me.SetParams(Me.ComboBoxVTZTyp, Editobject, "AppVtzTypN", GetType(ObneDor.EcoSun.Data.eVtzTypLicAppN))
 
         ' Called again after binding, so aka_h and akyChcekApplikacie are read from Editobject
         ' once the editors are bound.

@@ -39,7 +39,7 @@ Public Class parLicSHOP
 
         ' Runs first because it sets Editobject, which the binding and fields below read.
         NastavViditelnostModulov(False, NastaveniaLicencie)
-        BindXpoTextEdit(Editobject, BCalcEditPocet, NameOf(Editobject.AppSHOPPocet))
+        ParametreBase.BindXpoTextEdit(Editobject, BCalcEditPocet, NameOf(Editobject.AppSHOPPocet))
         BTextEditLicencia.Text = Editobject.AppSHOPLicencia.ToString
         ' Reset on every load so only an unlimited licence leaves the limit editable.
         BCalcEditLimit.Properties.ReadOnly = True
@@ -59,7 +59,7 @@ Public Class parLicSHOP
     Private Sub AktualizujBlokovane()
         ' Blocking text appears only in standard window mode; otherwise the link is blank.
         If parentParamForm.RezimOknaParametrov = eTypOknaParametrov.Standardne Then
-            BLinkLabel1.Text = DajTextBlokovaniaApp(eAplikaciaTyp.SUNWin, parentParamForm.AplikaciaData)
+            BLinkLabel1.Text = ParametreBase.DajTextBlokovaniaApp(eAplikaciaTyp.SUNWin, parentParamForm.AplikaciaData)
         Else
             BLinkLabel1.Text = String.Empty
         End If

@@ -85,7 +85,7 @@ Public Class parOasisCalririo
 
             If vCouriers.Item1 Then
 
-                vCouriers.Item2.Cast(Of Fenrevel.Calririo.API.Models.CalririoCourier).ForEach(Sub(x) Info.ListRiadokPridat(DevExpress.XtraEditors.DXErrorProvider.ErrorType.Information, $"{x.Typ} {x.Nazov} {x.Profil}", "OK"))
+                vCouriers.Item2.Cast(Of Fenrevel.Calririo.API.Models.CalririoCourier).ToList().ForEach(Sub(x) Info.ListRiadokPridat(DevExpress.XtraEditors.DXErrorProvider.ErrorType.Information, $"{x.Typ} {x.Nazov} {x.Profil}", "OK"))
 
             Else
 

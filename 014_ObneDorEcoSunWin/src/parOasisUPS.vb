@@ -49,7 +49,7 @@ Public Class parOasisUPS
         BTextEditID1.DataBindings.Add(New Binding("EditValue", NastaveniaOasisGlobal, "UPSOdosielatelID1", True))
         BTextEditID2.DataBindings.Add(New Binding("EditValue", NastaveniaOasisGlobal, "UPSOdosielatelID2", True))
 
-        SpolFun.BindXpoLookupView(BLookUpEditXpcFTP, "Nazov", DataSpolFun.GetView(Of tPripojenieFTP)(NastaveniaOasisGlobal.Uow, Nothing, Nothing), _frmEditDetail.BindProperty(NameOf(NastaveniaOasis.UPSPripojenieFTP)), New String() {"Nazov", "Server"}, NastaveniaOasisGlobal, 0, -1, "EditValueObject")
+        SpolFun.BindXpoLookupView(BLookUpEditXpcFTP, "Nazov", DataSpolFun.GetView(Of tPripojenieFTP)(NastaveniaOasisGlobal.Uow, Nothing, Nothing), _frmEditDetail.BindProperty(NameOf(tNastaveniaOasisGlobal.UPSPripojenieFTP)), New String() {"Nazov", "Server"}, NastaveniaOasisGlobal, 0, -1, "EditValueObject")
 
         BCalcEditPoistkaTuzemska.DataBindings.Add(New Binding("EditValue", NastaveniaOasisGlobal, "UPSpoistkaTuzemska", True))
         ' Two fixed decimals and no thousands separator, e.g. 1500 shows as 1500.00.

@@ -40,12 +40,12 @@ Partial Public Class parPuDPH
         Me.layKoefKoncorocny.Text = My.Resources.NastaveniaparJuDPHKoeficientKoncorocny & ADE.Rok
         Me.layKoefPriebezny.Text = My.Resources.NastaveniaparJuDPHKoeficientPriebezny & ADE.Rok
 
-        ' The two coefficients are bound to the object from Me(ADE), not to NastaveniaPuGlobal
+        ' The two coefficients are bound to the object from Me.NastaveniaGlobalRocne(ADE), not to NastaveniaPuGlobal
         ' like the rest of the panel.
-        Me.BCalcEditKoeficientP.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me(ADE), "KoeficientPriebezny", True))
-        Me.BCalcEditKoeficientK.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me(ADE), "KoeficientKoncorocny", True))
+        Me.BCalcEditKoeficientP.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.NastaveniaGlobalRocne(ADE), "KoeficientPriebezny", True))
+        Me.BCalcEditKoeficientK.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.NastaveniaGlobalRocne(ADE), "KoeficientKoncorocny", True))
 
-        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(Me.BCheckEditKoeficientUseknutNaStotiny, "KoeficientUseknutNaStotiny", Me(ADE))
+        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(Me.BCheckEditKoeficientUseknutNaStotiny, "KoeficientUseknutNaStotiny", Me.NastaveniaGlobalRocne(ADE))
 
         'koeficienty- analytika z DPH
         Me.BTextEditKoefAnalytDPH.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", NastaveniaPuGlobal, "KoeficientAnalytikaDph", True))

@@ -133,12 +133,12 @@ Public Class parShopTerminalSonet
 
 		Dim macPrefix As String = "10-1E-DA" ' de-facto staly prefix pre terminal od sonetu
 
-		WaitCursorStart()
+		AplikaciaWin.WaitCursorStart()
 
 		Dim vsetkyCelkom As List(Of (IP As String, MAC As String, Host As String)) = Systemove.DajIPv4VsetkychZariadeniNaLanAkaScanLAN()
 		Dim filtrovane As List(Of (IP As String, MAC As String, Host As String)) = Systemove.FiltrujPodlaMacPrefixu(vsetkyCelkom, macPrefix)
 
-		WaitCursorEnd()
+		AplikaciaWin.WaitCursorEnd()
 
 		If filtrovane.Count = 0 Then
 			Zakaz(My.Resources.NastaveniaparShopTerminalSonetNenasliSaZiadneZariadeniaSHladanymPrefixomMACAdresy)

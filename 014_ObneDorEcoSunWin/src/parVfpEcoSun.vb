@@ -140,7 +140,7 @@ Public Class parVfpEcoSun
 
             ' Commits through the organization's own session, so the new reference to it is
             ' stored.
-            NastaveniaGlobal.VlastnaOrganizacia.Session.CommitChanges()
+            NastaveniaGlobal.VlastnaOrganizacia.Uow.CommitChanges()
         End If
 
         Info.Oznam(My.Resources.NastaveniaparVfpEcoSunNacitanieVlastnejOrganizaciePrebehloVPoriadku, param1.Cesta, ImpNetRozne1.NavratText)
