@@ -249,7 +249,7 @@ Partial Class EditUloha
     ' TypLayout must be set before InitSchvalovanie runs, so approval cases get the approval
     ' layout.
     If EditUloha.Pripad IsNot Nothing Then
-      If EditUloha.Pripad.Typ = eTypPripadu.Schvalovanie Then
+      If EditUloha.Pripad.Typ = eTypPripadu.Schvaľovanie Then
         TypLayout = "Schvalovanie"
       End If
     End If

@@ -62,7 +62,7 @@ Partial Public Class EditUloha
 						.Properties.AddRange(New DevExpress.Xpo.ViewProperty() {
 							New DevExpress.Xpo.ViewProperty("Schvalovatel", DevExpress.Xpo.SortDirection.None, "[Zodpovedny.LoginMeno]", True, True),
 							New DevExpress.Xpo.ViewProperty("LogDatumZmeny", DevExpress.Xpo.SortDirection.Ascending, "LogDatumZmeny", False, True)})
-						.Criteria = CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND (SchvalovanieStav = ? OR SchvalovanieStav = ?)", EditUloha.Pripad, "Schvaľovanie", EnumStavSchvalovania.Schvalene, EnumStavSchvalovania.NeuspesneSchvalovanie)
+						.Criteria = CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND (SchvalovanieStav = ? OR SchvalovanieStav = ?)", EditUloha.Pripad, "Schvaľovanie", EnumStavSchvalovania.Schválené, EnumStavSchvalovania.NeuspesneSchvalovanie)
 						For Each Row As DevExpress.Xpo.ViewRecord In MyView
 							' Builds "a, b, c". With no rows the label keeps its default text.
 							If SchvalovatelString = String.Empty Then

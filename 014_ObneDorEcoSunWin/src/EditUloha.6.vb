@@ -189,7 +189,7 @@ Partial Public Class EditUloha
             pomPredmet = My.Resources.Nová_úloha_z_CRM & EditUloha.Zadanie & zapTxt
             pomText = MailyMerge.Jeden(Me.AplikaciaData, EditCollection, "MailyMerge_NovaReklamaciaNORTEVIK.rtf", False, False)
         ElseIf EditUloha.Pripad IsNot Nothing AndAlso
-            EditUloha.Pripad.Typ = eTypPripadu.Schvalovanie Then
+            EditUloha.Pripad.Typ = eTypPripadu.Schvaľovanie Then
             pomPredmet = String.Format(My.Resources.Pro_EditSchvalovanie_PoziadavkaNaSchvalenie01, EditUloha.Zadanie, zapTxt)
             pomText = MailyMerge.Jeden(Me.AplikaciaData, EditCollection, "MailyMerge_PoziadavkaNaSchvalenie.rtf", False, False)
         Else
@@ -329,7 +329,7 @@ Partial Public Class EditUloha
         Dim pomText As String
 
         If Me.EditUloha.Pripad IsNot Nothing AndAlso
-           Me.EditUloha.Pripad.Typ = eTypPripadu.Schvalovanie Then
+           Me.EditUloha.Pripad.Typ = eTypPripadu.Schvaľovanie Then
             If Me.EditUloha.SchvalovanieStav = EnumStavSchvalovania.Schválené Then
                 pomPredmet = String.Format(My.Resources.Pro_Schvalovanie_SchvalenaPoziadavka01, EditUloha.Zadanie, zapTxt)
                 pomText = MailyMerge.Jeden(Me.AplikaciaData, EditCollection, "MailyMerge_SchvalenaUloha.rtf", False, False)

@@ -437,12 +437,12 @@ Partial Public Class EditUloha
 
 			Case EnumStavSchvalovania.Na_preposlanie
 				SchovajVsetkySchvalovacieTlacidla()
-			Case EnumStavSchvalovania.Presunuty
+			Case EnumStavSchvalovania.Presunuté
 				SchovajVsetkySchvalovacieTlacidla()
-			Case EnumStavSchvalovania.Schvaleny
+			Case EnumStavSchvalovania.Schválené
 				SchovajVsetkySchvalovacieTlacidla()
 
-			Case EnumStavSchvalovania.Na_schvalenie
+			Case EnumStavSchvalovania.Na_schválenie
 
 				UPanelSchvalovanieTlacidla1.BSimpleButtonSchvalit.Enabled = True
 				UPanelSchvalovanieTlacidla1.BSimpleButtonSchvalitAPosunut.Enabled = True

@@ -21,7 +21,7 @@ Public Class EditUctovnyRok
 
     Private Sub InitProperties()
         ' EditObject must be a tUctovnyRok.
-        ajn = CType(Me.EditObject, ObneDor.SelneRix.Data.tUctovnyRok)
+        ajn = CType(Me.EditObject, ObneDor.EcoSun.Data.tUctovnyRok)
         MyBase.BindXpoTextEdit(Me.BTextEditUctovnyRok, "Nazov")
         MyBase.BindXpoTextEdit(Me.BTextEditUctovnyRokPopis, "Popis")
         MyBase.BindXpoTextEdit(Me.BDateEditUctovnyRokZaciatok, "Zaciatok")
@@ -29,7 +29,7 @@ Public Class EditUctovnyRok
         MyBase.BindXpoTextEdit(Me.BTextEditVerziaDat, "VerziaDat")
         MyBase.BindXpoCheckEdit(Me.BCheckEditBezOASIS, "BezDatFENREVEL")
         Me.InitPanels()
-        CType(Me.EditObject, ObneDor.SelneRix.Data.tUctovnyRok).UrobitZmenu = True
+        CType(Me.EditObject, ObneDor.EcoSun.Data.tUctovnyRok).UrobitZmenu = True
         ' Checked once at load: with a data version above zero, the name and both dates become
         ' read-only, while the description and the option stay editable.
         If ajn.VerziaDat > 0 Then
