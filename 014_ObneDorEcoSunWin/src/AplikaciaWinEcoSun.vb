@@ -602,7 +602,7 @@ Public Class AplikaciaWinEcoSun
         End If
 
         tUloha.GridForm = GetType(GridUloha)
-        tPriloha.EditForm = GetType(ObneDor.Fw.Win.EditPopisPrilohy)
+        tPriloha.EditForm = GetType(ObneDor.Fw.Win.frmEditCiselnik)
         tSprava.EditForm = GetType(EditSprava)
 
         tSprava.GridForm = GetType(GridSpravy)

@@ -45,27 +45,27 @@ Partial Public Class MenuOasis
     ''' </summary>
     Private Sub BarButtonImportOsoby_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonImportOsoby.ItemClick
         Dim lImport As New ImportExcelNortevik(MainHlavneOknoEcoSun.AplikaciaDataEcoSun)
-        lImport.ImportXLS(Data.TypExcelImportu.Osoby)
+        lImport.ImportXLS(Data.TypExcelImportu.XlsImportOsoby)
     End Sub
 
     Private Sub BarButtonImportZmeny_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonImportZmeny.ItemClick
         Dim lImport As New ImportExcelNortevik(MainHlavneOknoEcoSun.AplikaciaDataEcoSun)
-        lImport.ImportXLS(Data.TypExcelImportu.Zmeny)
+        lImport.ImportXLS(Data.TypExcelImportu.XlsImportZmeny)
     End Sub
 
     Private Sub BarButtonImportOperacie_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonImportOperacie.ItemClick
         Dim lImport As New ImportExcelNortevik(MainHlavneOknoEcoSun.AplikaciaDataEcoSun)
-        lImport.ImportXLS(Data.TypExcelImportu.Operacie)
+        lImport.ImportXLS(Data.TypExcelImportu.XlsImportVyrobOperacie)
     End Sub
 
     Private Sub BarButtonImportArtikle_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonImportArtikle.ItemClick
         Dim lImport As New ImportExcelNortevik(MainHlavneOknoEcoSun.AplikaciaDataEcoSun)
-        lImport.ImportXLS(Data.TypExcelImportu.Artikle)
+        lImport.ImportXLS(Data.TypExcelImportu.XlsImportArtikle)
     End Sub
 
     Private Sub BarButtonImportNormy_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonImportNormy.ItemClick
         Dim lImport As New ImportExcelNortevik(MainHlavneOknoEcoSun.AplikaciaDataEcoSun)
-        lImport.ImportXLS(Data.TypExcelImportu.Normy)
+        lImport.ImportXLS(Data.TypExcelImportu.XlsImportNormy)
     End Sub
 
     ''' <summary>
@@ -74,7 +74,7 @@ Partial Public Class MenuOasis
     ''' </summary>
     Private Sub BarButtonImportAll_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonImportAll.ItemClick
         Dim lImport As New ImportExcelNortevik(MainHlavneOknoEcoSun.AplikaciaDataEcoSun)
-        lImport.ImportXLS(Data.TypExcelImportu.IntegraciaOsoby)
+        lImport.ImportXLS(Data.TypExcelImportu.XlsImportVsetky)
     End Sub
 
     ''' <summary>

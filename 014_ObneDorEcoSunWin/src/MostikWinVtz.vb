@@ -10,4 +10,8 @@ Public Class MostikWinVtz
 		typ = eAplikaciaTyp.EcosunVtz
 	End Sub
 
+	' Registers the VTZ/UTZ edit forms; the module's bridge (035 MostikWinVtzDll) overrides it.
+	Public Overridable Overloads Sub InicializujEditForm(lAplikaciaData As Fw.Data.AplikaciaData)
+	End Sub
+
 End Class

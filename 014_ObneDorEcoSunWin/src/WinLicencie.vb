@@ -113,7 +113,7 @@ Public Class WinLicencie : Inherits DataLicencie
             AkuVybral = fx.AkeMamKluce
         Else
             ' Any result other than OK reports the key type as undetermined.
-            AkuVybral = eakyTypKlucaVyber.AkytypyNeurcene
+            AkuVybral = eakyTypKlucaVyber.Ziaden
         End If
         Return odpoved
     End Function

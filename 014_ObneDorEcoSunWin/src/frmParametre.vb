@@ -113,6 +113,35 @@ Partial Public Class frmParametre
     End Sub
 
     ''' <summary>
+    ''' OK (joined by AddHandler in each constructor): the open page must validate, Microsoft 365 mail
+    ''' settings must be complete and an edited SMS gateway draft valid; the licences are applied to the
+    ''' module switches, the EcoSun and framework settings are saved, the conversions a licence change
+    ''' needs run, and the window closes (VYPINATKO: the closing checks the licences again).
+    ''' </summary>
+    Private Sub cmdOK_Click(sender As Object, e As EventArgs)
+        If ReadOnlyMod Then Return
+        If AktualneParametre IsNot Nothing AndAlso Not AktualneParametre.Validator() Then Return
+        If Not ParametreMicrosoft365SuValidne() Then
+            Info.Vystraha("Pre odosielanie cez Microsoft 365 vyplňte Client ID, Client Secret, e-mail odosielateľa a Tenant ID.")
+            Return
+        End If
+        Dim lNavrh As SmsBulkGateNavrh = pParamParEcoSun?.NavrhSmsBrany
+        Dim lSmsHodnoty As SmsBulkGateNastavenia = Nothing
+        If Not PripravSmsBranu(lNavrh, lSmsHodnoty) Then Return
+        If lSmsHodnoty IsNot Nothing Then SmsBulkGateUlozisko.Prirad(AplikaciaDataEcoSun.Nastavenia.Global, lSmsHodnoty)
+
+        VYPINATKO = True
+        PreverLicencie(True, Nothing)
+        AplikaciaDataEcoSun.Nastavenia.Ulozit(AplikaciaDataEcoSun)
+        AplikaciaData.NastaveniaFw.Ulozit()
+        If lSmsHodnoty IsNot Nothing Then lNavrh.ObnovPoUlozeni(AplikaciaDataEcoSun.Nastavenia.Global)
+        lText_XML.OverSpravnostKluca(True)
+        prevrCiTrebaKonverziu(eRocneKonverzie.AjRocneAjNadrocne)
+        AplikaciaWin.MainForm.DemoInfo(True, False)
+        Close()
+    End Sub
+
+    ''' <summary>
     ''' Applies licences to the module switches. The base result is ignored and this always returns
     ''' True. Requires StartParam to have run, since the licences are read from pParamParEcoSun.
     ''' </summary>
@@ -694,7 +723,7 @@ Partial Public Class frmParametre
             .TreeNazov = My.Resources.CrmSpecialne
             .Index = 1405
             .RodicIndex = 7
-            .Editor = GetType(parJuSpecialne)
+            .Editor = Nothing ' parJuSpecialne is in no part of the first commit; a node without an editor opens no page
         End With
         addDoZoznam(lTreeArray)
 
@@ -1477,7 +1506,7 @@ Partial Public Class frmParametre
             .TreeNazov = My.Resources.Schvaľovanie
             .Index = 138
             .RodicIndex = 4
-            .Editor = GetType(parCrmSchvalovanie)
+            .Editor = Nothing ' parCrmSchvalovanie is in no part of the first commit; a node without an editor opens no page
         End With
         addDoZoznam(lTreeArray)
 
@@ -1648,7 +1677,7 @@ Partial Public Class frmParametre
             .RodicIndex = 8
             ' The editor is chosen from TypVzhladuVTZ when the tree is built. After that setting
             ' changes, the other editor appears only once the list is built again.
-            If CType(AplikaciaWin.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.TypVzhladuVTZ = eTypVzhledu.V3 Then
+            If CType(AplikaciaWin.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.TypVzhladuVTZ = enumTypVzhladuVTZ.verzia3 Then
                 .Editor = GetType(parVtzPrehliadkyV3)
             Else
                 .Editor = GetType(parVtzPrehliadky)

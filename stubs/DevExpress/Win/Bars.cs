@@ -463,7 +463,7 @@ namespace DevExpress.XtraBars
         public event CollectionChangeEventHandler CollectionChanged;
         internal void Changed() { CollectionChanged?.Invoke(this, new CollectionChangeEventArgs(CollectionChangeAction.Refresh, null)); OwnerBar?.Rebuild(); }
         internal void AddFromInfo(LinkPersistInfo i) { var l = MakeLink(i.Item); l.BeginGroup = i.BeginGroup; l.Visible = i.Visible; if (i.UserCaption != null && (i.UserDefine & BarLinkUserDefines.Caption) != 0) l.UserCaption = i.UserCaption; l.UserDefine = i.UserDefine; l.UserWidth = i.UserWidth; l.UserPaintStyle = i.UserPaintStyle; links.Add(l); i.Item.Links.Add(l); Changed(); }
-        BarItemLink MakeLink(BarItem item) { if (item.Manager == null) item.Manager = OwnerBar?.Manager ?? OwnerItem?.Manager ?? OwnerMenu?.Manager; return new BarItemLink(item, this); }
+        BarItemLink MakeLink(BarItem item) { if (item.Manager == null) item.Manager = OwnerBar?.Manager ?? OwnerItem?.Manager ?? OwnerMenu?.Manager; return item is BarCheckItem ? new BarCheckItemLink(item, this) : new BarItemLink(item, this); }
         public int Count => links.Count;
         public BarItemLink this[int i] => links[i];
         public BarItemLink Add(BarItem item) { var l = MakeLink(item); links.Add(l); item.Links.Add(l); Changed(); (OwnerItem as BarCustomContainerItem)?.RaiseLinkAdded(l); return l; }
