@@ -49,4 +49,8 @@ Public Class MostikWinPam
 
         Return Nothing
     End Function
+
+    ' Exports the meal-takers list for Kredit7 (the payroll bridge, 003 MostikWinPamDll, overrides it).
+    Public Overridable Sub ExportStravnikovKredit7(ByRef lAplikaciaData As Fw.Data.AplikaciaData)
+    End Sub
 End Class

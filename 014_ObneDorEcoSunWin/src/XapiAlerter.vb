@@ -51,7 +51,7 @@ Public Class XapiAlerter
         uow = New UnitOfWorkEcoSun(lAplikaciaData)
 
         XapiAlert = lAlert
-        If lAplData.Nastavenia.Global.TypUstredne = eTypUstredne.YeastarP550 OrElse lAplData.Nastavenia.Global.TypUstredne = eTypUstredne.XAPI Then
+        If lAplData.Nastavenia.Global.TypUstredne = eTypUstredne.Yeastar OrElse lAplData.Nastavenia.Global.TypUstredne = eTypUstredne.XAPI Then
             InitTeleSpy()
         End If
     End Sub
@@ -107,7 +107,7 @@ Public Class XapiAlerter
             If Not ValidaciaXAPI(Klapka, XapiServer, XapiUser) Then Exit Sub
             InicializaciaXAPI(Klapka, XapiUser)
 
-        ElseIf lAplikaciaData.Nastavenia.Global.TypUstredne = eTypUstredne.YeastarP550 Then
+        ElseIf lAplikaciaData.Nastavenia.Global.TypUstredne = eTypUstredne.Yeastar Then
             Dim XapiPort As String = lAplikaciaData.Nastavenia.Global.YeastarPort
             XapiServer = lAplikaciaData.Nastavenia.Global.YeastarUrl
 

@@ -137,9 +137,9 @@ Partial Public Class frmMDIEcoSunMain
 
         ' Only the customer flag is checked here. No module switch or access right applies. The
         ' same is true for the Brarotor and TS entries below.
-        If AplikaciaDataEcoSun.SpolocneAppData.Kanal Then
+        If AplikaciaDataEcoSun.SpolocneAppData.Kanal AndAlso Type.GetType("ObneDor.EcoSun.Win.GridZasah") IsNot Nothing Then ' window by name: in no part of the first commit
             Okna.Add("BarCrmAgendyZasahy" _
-                       , New bMDIMain.Okno(GetType(GridZasah), My.Resources.Zásahy _
+                       , New bMDIMain.Okno(Type.GetType("ObneDor.EcoSun.Win.GridZasah"), My.Resources.Zásahy _
                                            , My.Resources.Project_Centre1 _
                                            , "CRM", Nothing, Nothing, Nothing))
         End If
@@ -164,9 +164,9 @@ Partial Public Class frmMDIEcoSunMain
                                           , My.Resources.BO_Task _
                                           , "CRM", Nothing, Nothing, Nothing))
             ' The diary is added only with Welnedor, and only inside the task condition.
-            If AplikaciaDataEcoSun.SpolocneAppData.Welnedor Then
+            If AplikaciaDataEcoSun.SpolocneAppData.Welnedor AndAlso Type.GetType("ObneDor.EcoSun.Win.GridAktivita") IsNot Nothing Then ' window by name: in no part of the first commit
                 Okna.Add("BarCrmAgendyDennik" _
-                     , New bMDIMain.Okno(GetType(GridAktivita), My.Resources.Denník _
+                     , New bMDIMain.Okno(Type.GetType("ObneDor.EcoSun.Win.GridAktivita"), My.Resources.Denník _
                                          , My.Resources.BO_Task_Complete _
                                          , "CRM", Nothing, Nothing, Nothing))
             Else
@@ -537,7 +537,7 @@ Partial Public Class frmMDIEcoSunMain
             ' Pravnik and Welnedor use the file wording from Konstanty instead of the generic "new
             ' case" text.
             If AplikaciaDataEcoSun.SpolocneAppData.Pravnik Or AplikaciaDataEcoSun.SpolocneAppData.Welnedor Then
-                prip = Konstanty.STR_NovySpis
+                prip = EcoSun.Data.Konstanty.STR_NovySpis
             End If
 
             Okna.Add("BarCrmRychleNovyProjekt" _
@@ -562,7 +562,7 @@ Partial Public Class frmMDIEcoSunMain
             Dim orgs As String = MLString.ml_string(1661, "Nová organizácia")
             ' Pravnik and Welnedor use the client wording from Konstanty.
             If AplikaciaDataEcoSun.SpolocneAppData.Pravnik Or AplikaciaDataEcoSun.SpolocneAppData.Welnedor Then
-                orgs = Konstanty.STR_NovyKlient
+                orgs = EcoSun.Data.Konstanty.STR_NovyKlient
             End If
             Okna.Add("BarCrmRychleNovaOrganizacia" _
                            , New bMDIMain.Okno(Nothing, orgs _

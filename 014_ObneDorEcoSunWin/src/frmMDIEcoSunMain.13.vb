@@ -321,7 +321,7 @@ Partial Public Class frmMDIEcoSunMain
             Dim MagickyRetazec = MLString.ml_string(1660, "Nový prípad")
             If Me.AplikaciaData.SpolocneAppData.AldeRix Then
                 ' AldeRix changes only the caption; the key stays the same.
-                MagickyRetazec = Konstanty.STR_NovyNosic
+                MagickyRetazec = EcoSun.Data.Konstanty.STR_NovyNosic
             End If
             Okna.Add("BarProRychleNovyProjekt", New Okno(Nothing, MagickyRetazec, My.Resources.ProjektOP_New, "PRO", MLString.ml_string(1659, "Rýchle voľby"), "BarProRychleNovyProjekt"))
         End If
@@ -330,7 +330,7 @@ Partial Public Class frmMDIEcoSunMain
             Dim MagickyRetazec = MLString.ml_string(1661, "Nová organizácia")
             ' Pravnik or Welnedor switch the caption to STR_NovyKlient; the key stays the same.
             If AplikaciaDataEcoSun.SpolocneAppData.Pravnik Or AplikaciaDataEcoSun.SpolocneAppData.Welnedor Then
-                MagickyRetazec = Konstanty.STR_NovyKlient
+                MagickyRetazec = EcoSun.Data.Konstanty.STR_NovyKlient
             End If
             Okna.Add("BarProRychleNovaOrganizacia", New Okno(Nothing, MagickyRetazec, My.Resources.BO_Organization_New, "PRO", MLString.ml_string(1659, "Rýchle voľby"), "BarProRychleNovaOrganizacia"))
         End If

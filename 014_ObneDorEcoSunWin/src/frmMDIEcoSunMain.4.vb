@@ -135,8 +135,8 @@ Partial Public Class frmMDIEcoSunMain
             AddHandler BarSYSTEMVyvojarOknoVyvojara.ItemClick, AddressOf BarSYSTEMVyvojarOknoVyvojara_ItemClick
             AddHandler BarSYSTEMVyvojarGodMode.ItemClick, AddressOf BarSYSTEMVyvojarGodMode_ItemClick
 
-            If AplikaciaDataEcoSun.Nastavenia.Global.TypUstredne = eTypUstredne.Zabbix OrElse
-              AplikaciaDataEcoSun.Nastavenia.Global.TypUstredne = eTypUstredne.Oasis Then
+            If AplikaciaDataEcoSun.Nastavenia.Global.TypUstredne = eTypUstredne.Xapi OrElse
+              AplikaciaDataEcoSun.Nastavenia.Global.TypUstredne = eTypUstredne.Yeastar Then
 
                 oXapiAlerter = New XapiAlerter(Me, AplikaciaDataEcoSun, Me.AplikaciaWin, AlertControl2)
             End If

@@ -96,7 +96,7 @@ Partial Public Class frmMDIEcoSunMain : Inherits bMDIMain
         End If
 
         ' The blocking message appears only when one of the new-year checks set a text.
-        If IsNotEmpty(txt) Then
+        If txt.IsNotEmpty Then
             'skusal som Dialog predsa su to chybove hlasky, ktore treba potvrdit alebo zrusit 
 
             Info.Zakaz(txt, txtDoklady)
@@ -129,7 +129,7 @@ Partial Public Class frmMDIEcoSunMain : Inherits bMDIMain
                 ' A rate of 0 percent is valid only for the Nullovana type. Any other type
                 ' with 0 percent is reported.
                 Dim zaznamy = (From d In uow.Query(Of tDphSadzba)()
-                                    Where d.Percento = 0D And d.TypDph <> eTypDph.Nullovana)
+                                    Where d.Percento = 0D And d.TypDph <> eDphTyp.Nulová)
                 If zaznamy.Any Then
                     Info.Vystraha(My.Resources.MdiNekorektneSadzbyDph)
                 End If
@@ -490,7 +490,7 @@ Partial Public Class frmMDIEcoSunMain : Inherits bMDIMain
         ' The base caption is set first, so the development hint is appended to it rather than
         ' overwritten.
         MyBase.SetVerziaCaption()
-        If Konstanty.VyvojovaVerzia Then
+        If EcoSun.Data.Konstanty.VyvojovaVerzia Then
             BarStaticItemVerziaCaption.Glyph = My.Resources.screen1
             BarStaticItemVerziaCaption.Hint += vbCrLf + My.Resources.MdiVyvojovaVerzia
         End If

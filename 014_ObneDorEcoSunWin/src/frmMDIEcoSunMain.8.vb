@@ -198,7 +198,7 @@ Partial Public Class frmMDIEcoSunMain
                     ' The Excel pivot opens outside the application, so f stays Nothing. Entry
                     ' types not listed also return Nothing.
                     Case enumTypMenuZaznam.ExcelPivot
-                        BiHelper.SpustiExcelPivot()
+                        BiHelper.SpustiExcelPivot(eBiExcelFunkcia.UpdateAndShow)
                     Case enumTypMenuZaznam.NativePivot
                         f = BiHelper.ZobrazDashboard()
                     Case enumTypMenuZaznam.Pivot

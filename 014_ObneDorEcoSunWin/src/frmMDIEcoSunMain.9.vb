@@ -39,15 +39,15 @@ Partial Public Class frmMDIEcoSunMain
                 End If
                 ' The AldeRix block runs later and overwrites this caption when both flags are
                 ' set, leaving STR_Nosice.
-                If lOkno.FormId = "BarCrmAgendyProjekty" Then lOkno.FormCaption = Konstanty.STR_Spisy
-                If lOkno.FormId = "BarCrmAgendyOrganizacie" Then lOkno.FormCaption = Konstanty.STR_Klienti
-                If lOkno.FormId = "BarCrmAgendyOsoby" Then lOkno.FormCaption = Konstanty.STR_Kontakty
+                If lOkno.FormId = "BarCrmAgendyProjekty" Then lOkno.FormCaption = EcoSun.Data.Konstanty.STR_Spisy
+                If lOkno.FormId = "BarCrmAgendyOrganizacie" Then lOkno.FormCaption = EcoSun.Data.Konstanty.STR_Klienti
+                If lOkno.FormId = "BarCrmAgendyOsoby" Then lOkno.FormCaption = EcoSun.Data.Konstanty.STR_Kontakty
             End If
             If AplikaciaDataEcoSun.SpolocneAppData.Welnedor Then
                 If lOkno.FormId = "BarCrmAgendyDennik" Then lOkno.FormCaption = My.Resources.Denník
             End If
             If AplikaciaDataEcoSun.SpolocneAppData.AldeRix Then
-                If lOkno.FormId = "BarCrmAgendyProjekty" Then lOkno.FormCaption = Konstanty.STR_Nosice
+                If lOkno.FormId = "BarCrmAgendyProjekty" Then lOkno.FormCaption = EcoSun.Data.Konstanty.STR_Nosice
             End If
             If AplikaciaDataEcoSun.SpolocneAppData.Brarotor Then
                 If lOkno.FormId = "BarCrmAgendyObchodnePripady" Then lOkno.FormCaption = My.Resources.Kampane

@@ -104,6 +104,11 @@ Public Enum eTypUstredne
     <System.ComponentModel.Description("Daktela")>
     <ObneDor.Fw.Data.DescriptionEn("Daktela")>
     Daktela
+    ' The XAPI exchange (028 Xapi): the CRM settings page (parCrmXapi) has its own group for it, the call alerter
+    ' (XapiAlerter) connects to it.
+    <System.ComponentModel.Description("XAPI")>
+    <ObneDor.Fw.Data.DescriptionEn("XAPI")>
+    Xapi
 End Enum
 
 Public Enum eTypOdberatela
