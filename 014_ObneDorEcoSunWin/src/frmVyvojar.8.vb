@@ -51,7 +51,7 @@ Partial Public Class frmVyvojar
                 ' same instance as the source's.
                 cielApp.ROT.AppRok = VratKlonAppRok(pAppData)
                 cielApp.ROT.Obdobie = pAppData.ROT.Obdobie
-                Konstanty.ThreadSafe = False
+                Fw.Data.Konstanty.ThreadSafe = False
 
                 ' DatabaseAndSchema makes XPO create the XML file and its tables when they are
                 ' missing.
