@@ -51,14 +51,14 @@ Public Class EditPlanovanieUdrzby
             End If
         End If
 
-        BindSearchLookUpEditLinq(BSearchLookUpEditZariadenie, OdkryZading.GetMember(Of String)(Function(x) x.Nazov), (From z In GetQuery(Of tZariadenie)() Where z.SledovatUdrzbu = True), OdkryZading(Function(x) x.Zariadenie), New String() {OdkryZading.GetMember(Of String)(Function(x) x.EvidencneCislo), OdkryZading.GetMember(Of String)(Function(x) x.Nazov)}, 700)
+        BindSearchLookUpEditLinq(BSearchLookUpEditZariadenie, NameOf(tZariadenie.Nazov), (From z In GetQuery(Of tZariadenie)() Where z.SledovatUdrzbu = True), OdkryZading(Function(x) x.Zariadenie), New String() {NameOf(tZariadenie.EvidencneCislo), NameOf(tZariadenie.Nazov)}, 700)
         If EditMod = EditMod.New_ AndAlso ParentObject IsNot Nothing Then
             BSearchLookUpEditZariadenie.EditValueObject = CType(ParentObject, tZariadenie)
         End If
         ' When opened from a parent, the equipment is fixed to that parent.
         BSearchLookUpEditZariadenie.Enabled = (ParentObject Is Nothing)
 
-        BindXpoGridLookup(BGridLookUpEditPlanZadanie, tTypUdrzby.FN.Nazov, New XPCollectionSun(EditUnitOfWork, GetType(tTypUdrzby)), OdkryZading(Function(x) x.PlanAktivita), New String() {tTypUdrzby.FN.Nazov})
+        BindXpoGridLookup(BGridLookUpEditPlanZadanie, NameOf(tTypUdrzby.Nazov), New XPCollectionSun(EditUnitOfWork, GetType(tTypUdrzby)), OdkryZading(Function(x) x.PlanAktivita), New String() {NameOf(tTypUdrzby.Nazov)})
         BindXpoTextEdit(BTextEditZadanie, OdkryZading.GetMember(Of String)(Function(x) x.Zadanie))
         BindXpoTextEdit(BMemoEditPopisPlanu, OdkryZading.GetMember(Of String)(Function(x) x.PopisUlohy))
         BindXpoTextEdit(BTextEditH1, OdkryZading.GetMember(Of String)(Function(x) x.Hodnota1))
@@ -69,17 +69,17 @@ Public Class EditPlanovanieUdrzby
         ' The same criteria limit the responsible user, the performer and the additional
         ' performers.
         Dim CritZodpoved As DevExpress.Data.Filtering.CriteriaOperator = DataSpolfunEcoSun.DajCriteriaZodpovedni(CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.CmmsZodpovedni)
-        BindXpoLookupView(BLookUpEditXnoZodpovedny, tUzivatel.FN.LoginMeno, XpViewPlatniUzivatelia(CritZodpoved), OdkryZading(Function(x) x.Zodpovedny), New String() {tUzivatel.FN.LoginMeno})
+        BindXpoLookupView(BLookUpEditXnoZodpovedny, NameOf(tUzivatel.LoginMeno), XpViewPlatniUzivatelia(CritZodpoved), OdkryZading(Function(x) x.Zodpovedny), New String() {NameOf(tUzivatel.LoginMeno)})
 
         BindXpoCheckEdit(BCheckEditDokoncene, OdkryZading.GetMember(Of Boolean)(Function(x) x.Dokoncene))
         BindXpoCheckEdit(BCheckEditNesplnenePrekazka, OdkryZading.GetMember(Of Boolean)(Function(x) x.NesplneneKvoliPrekazke))
         BindXpoTextEdit(BMemoEditPopisUdrzby, OdkryZading.GetMember(Of String)(Function(x) x.PopisAktivity))
         BindXpoDateEdit(BDateEditDatum, OdkryZading.GetMember(Of Date)(Function(x) x.Datum))
         BindXpoTextEdit(BCalcEditST, OdkryZading.GetMember(Of Double)(Function(x) x.SkutocnyCasUdrzby))
-        BindXpoLookupView(BLookUpEditXnoVykonal, tUzivatel.FN.LoginMeno, XpViewPlatniUzivatelia(CritZodpoved), OdkryZading(Function(x) x.Vykonal), New String() {tUzivatel.FN.LoginMeno})
+        BindXpoLookupView(BLookUpEditXnoVykonal, NameOf(tUzivatel.LoginMeno), XpViewPlatniUzivatelia(CritZodpoved), OdkryZading(Function(x) x.Vykonal), New String() {NameOf(tUzivatel.LoginMeno)})
         Dim pcColDalsiVykonali As XPCollectionSun = DataSpolFun.XpColPlatniUzivatelia(EditUnitOfWork)
         pcColDalsiVykonali.Criteria = CritZodpoved
-        BindCheckedComboBox(BCheckedComboBoxDalsiVykon, pcColDalsiVykonali, tUzivatelBase.FN.LoginMeno, tUzivatelBase.FN.Oid, OdkryZading(Function(x) x.DalsiVykonali))
+        BindCheckedComboBox(BCheckedComboBoxDalsiVykon, pcColDalsiVykonali, NameOf(tUzivatelBase.LoginMeno), NameOf(tUzivatelBase.Oid), OdkryZading(Function(x) x.DalsiVykonali))
         ' Called with the bound value, so a record that is already completed opens with its
         ' completion fields enabled.
         PovolitZabolokovatPrvky(BCheckEditDokoncene.Checked)
@@ -101,13 +101,13 @@ Public Class EditPlanovanieUdrzby
         ' invalid organization already stored still displays.
         If EditMod = EditMod.New_ Or EditMod = EditMod.Update Then
             Dim dataOrg = (From z In GetQuery(Of tOrganizacia)() Where z.Neplatny = False)
-            BindSearchLookUpEditLinq(BSearchLookUpEditOrganizacia, tOrganizacia.FN.Nazov, dataOrg, OdkryZading(Function(x) x.Organizacia), SpolFunES.GetStlpceOrganizacia(AplikaciaData),, 0)
+            BindSearchLookUpEditLinq(BSearchLookUpEditOrganizacia, NameOf(tOrganizacia.Nazov), dataOrg, OdkryZading(Function(x) x.Organizacia), SpolFunES.GetStlpceOrganizacia(AplikaciaData),, 0)
         Else
-            BindSearchLookUpEditLinq(BSearchLookUpEditOrganizacia, tOrganizacia.FN.Nazov, GetQuery(Of tOrganizacia)(), OdkryZading(Function(x) x.Organizacia), SpolFunES.GetStlpceOrganizacia(AplikaciaData),, 0)
+            BindSearchLookUpEditLinq(BSearchLookUpEditOrganizacia, NameOf(tOrganizacia.Nazov), GetQuery(Of tOrganizacia)(), OdkryZading(Function(x) x.Organizacia), SpolFunES.GetStlpceOrganizacia(AplikaciaData),, 0)
         End If
 
-        BindXpoLookup(BLookUpEditStav, tStavUlohy.FN.Stav, New XPCollectionSun(EditUnitOfWork, GetType(tStavUlohy)), OdkryZading(Function(x) x.Stav), New String() {tStavUlohy.FN.Stav})
-        BindXpoLookupView(BLookUpKat1, tKategoriaAktivity.FN.Nazov, GetView(Of tKategoriaAktivity)(), OdkryZading(Function(x) x.Kategoria1), New String() {tKategoriaAktivity.FN.Nazov})
+        BindXpoLookup(BLookUpEditStav, NameOf(tStavUlohy.Stav), New XPCollectionSun(EditUnitOfWork, GetType(tStavUlohy)), OdkryZading(Function(x) x.Stav), New String() {NameOf(tStavUlohy.Stav)})
+        BindXpoLookupView(BLookUpKat1, NameOf(tKategoriaAktivity.Nazov), GetView(Of tKategoriaAktivity)(), OdkryZading(Function(x) x.Kategoria1), New String() {NameOf(tKategoriaAktivity.Nazov)})
         PlanovanaUdrzba.UpravaZEditFormu = True
     End Sub
     Private Sub SetLayoutLabels()

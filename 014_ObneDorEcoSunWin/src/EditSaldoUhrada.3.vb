@@ -151,8 +151,6 @@ Partial Public Class EditSaldoUhrada
 
     End Function
 
-    Private Delegate Function PrepUhradyInvokeDelegate() As Boolean
-
     Private Sub BCalcEditUhradaCM_Validated(sender As Object, e As EventArgs) Handles BCalcEditUhradaCM.Validated
         If Loaded Then
             ZdrojPrepoctuCM = eZdrojPrepoctuCM.UhradaCM
@@ -437,10 +435,5 @@ Partial Public Class EditSaldoUhrada
             End If
         End If
     End Sub
-
-    Private Enum eZdrojPrepoctuCM
-        UhradaCM
-        Nič
-    End Enum
 
 End Class

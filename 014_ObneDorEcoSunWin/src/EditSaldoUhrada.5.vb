@@ -100,8 +100,8 @@ Partial Public Class EditSaldoUhrada
                 layZapisatDoPokladne.Text = "Zapísané do pokladne"
                 If ObvofenPredpisanaUhrada Then
                     ' FindObject gives Nothing when no record has this code or number.
-                    PokladnicnyDokladPol.PredkontaciaPU = EditPD.EditUnitOfWork.FindObject(Of tPredkontaciaPU)(CriteriaOperator.Parse($"{tPredkontaciaPU.FN.Kod} = ?", "vf05"))
-                    dwn.HS = EditPD.EditUnitOfWork.FindObject(Of tHS)(CriteriaOperator.Parse($"{tHS.FN.Cislo} = ?", "1"))
+                    PokladnicnyDokladPol.PredkontaciaPU = EditPD.EditUnitOfWork.FindObject(Of tPredkontaciaPU)(CriteriaOperator.Parse($"{NameOf(tPredkontaciaPU.Kod)} = ?", "vf05"))
+                    dwn.HS = EditPD.EditUnitOfWork.FindObject(Of tHS)(CriteriaOperator.Parse($"{NameOf(tHS.Cislo)} = ?", "1"))
                     PokladnicnyDokladPol.HS = dwn.HS
                     PokladnicnyDokladPol.Poznamka = EditSaldo.DajPoznamkuUhrady()
                 End If
@@ -255,7 +255,7 @@ Partial Public Class EditSaldoUhrada
 
         If NovyPD Then
             ' Payments are entered with the zero VAT rate, and the rate cannot be changed.
-            EditPD.EditObjectPol.DphSadzba = EditUnitOfWork.FindObject(Of tDphSadzba)(CriteriaOperator.Parse($"{tDphSadzba.FN.Percento} = 0"))
+            EditPD.EditObjectPol.DphSadzba = EditUnitOfWork.FindObject(Of tDphSadzba)(CriteriaOperator.Parse($"{NameOf(tDphSadzba.Percento)} = 0"))
             If EditPD.pBLookUpEditDphSadzba IsNot Nothing Then EditPD.pBLookUpEditDphSadzba.Enabled = False
 
             ' The rate and the CM amounts are filled only for a foreign-currency cash desk.

@@ -44,10 +44,6 @@ Partial Public Class EditSaldoUhrada
     Friend WithEvents BCheckButtonZadatKurz As ObneDor.Fw.Win.bCheckButton
     Friend WithEvents layZadatKurz As ObneDor.Fw.Win.bLayoutControlItem
 
-    ''' <summary>
-    ''' Starts as False; read it only after it has been assigned for the current document.
-    ''' </summary>
-    Private NovyPD As Boolean
     Private PokladnicnyDokladPol As tPokladnicnyDokladPol
     Private PenaznyDennikPol As tPenaznyDennik
     ''' <summary>
@@ -55,16 +51,8 @@ Partial Public Class EditSaldoUhrada
     ''' reads it here must allow for Nothing until a caller assigns it.
     ''' </summary>
     Public DokladPol As iPolSaldo
-    ''' <summary>
-    ''' Starts as False when the form is created.
-    ''' </summary>
-    Private FormShown As Boolean
 
 
-    ''' <summary>
-    ''' Holds the enum's zero value until assigned.
-    ''' </summary>
-    Private ZdrojPrepoctuCM As eZdrojPrepoctuCM
     Private CmUhradaNatvrdo As Boolean
     Private _EditSaldo As tSaldo
     ''' <summary>
@@ -72,7 +60,6 @@ Partial Public Class EditSaldoUhrada
     ''' Nothing case.
     ''' </summary>
     Private criteriaUcetUhrada As CriteriaOperator
-    Private ZadavatCmAjKurz As Boolean
 
 
 End Class

@@ -39,8 +39,8 @@ Partial Public Class uPanelGrid
 
     'Spolocny append
     'zatvorám povodnú cestu[
-    Public Sub InitAsChildEdit(editObject As XPObjectObneDor, detailMember As String, editForm As System.Type,
-                               lAplikaciaWin As AplikaciaWin, Optional Reload As Boolean = True,
+    Public Sub InitAsChildEdit(editObject As XPObjectObneDor, detailMember As String, Optional editForm As System.Type = Nothing,
+                               Optional lAplikaciaWin As AplikaciaWin = Nothing, Optional Reload As Boolean = True,
                                Optional FilterCriteria As CriteriaOperator = Nothing, Optional lJeChildpanel As Boolean = True)
         ' With Reload = False, a panel that is already loaded returns here untouched. No
         ' handler, data source or mode is set again.
