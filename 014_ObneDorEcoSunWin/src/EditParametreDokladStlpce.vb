@@ -106,12 +106,12 @@ Public Class EditParametreDokladStlpce
             If String.IsNullOrEmpty(ltabulka) = False Then
                 ' The property names come from tDokladPP, but the same path is used for both
                 ' tables. The category number here must match the eKategoriaDokladu value passed.
-                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria1) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.Stlpec1Nazov, suc.Stlpec1Zapnuty, EcoSun.Data.eKategoriaDokladu.Kategoria1)
-                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria2) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.stlpec2Nazov, suc.stlpec2Zapnuty, EcoSun.Data.eKategoriaDokladu.Kategoria2)
-                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria3) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.stlpec3Nazov, suc.stlpec3Zapnuty, EcoSun.Data.eKategoriaDokladu.Kategoria3)
-                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria4) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.stlpec4Nazov, suc.stlpec4Zapnuty, EcoSun.Data.eKategoriaDokladu.Kategoria4)
-                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria5) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.stlpec5Nazov, suc.stlpec5Zapnuty, EcoSun.Data.eKategoriaDokladu.Kategoria5)
-                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria6) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.stlpec6Nazov, suc.stlpec6Zapnuty, EcoSun.Data.eKategoriaDokladu.Kategoria6)
+                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria1) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.Stlpec1Nazov, suc.Stlpec1Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat1)
+                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria2) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.stlpec2Nazov, suc.stlpec2Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat2)
+                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria3) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.stlpec3Nazov, suc.stlpec3Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat3)
+                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria4) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.stlpec4Nazov, suc.stlpec4Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat4)
+                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria5) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.stlpec5Nazov, suc.stlpec5Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat5)
+                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria6) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.stlpec6Nazov, suc.stlpec6Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat6)
                 ' DoplnStlpecNazov never commits, so all six changes are saved here in one commit
                 ' on UowStlpce.
                 oAplikaciaWin.AplikaciaData.UowStlpce.CommitChanges()

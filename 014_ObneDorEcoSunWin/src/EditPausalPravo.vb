@@ -49,7 +49,7 @@ Public Class EditPausalPravo
     End Sub
 
     Private Sub BLinkLabelUloha_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles BLinkLabelUloha.LinkClicked
-        bMDIMain.SpustEditOknoEditObj(editPravo.UlohaVezba, CType(AplikaciaWin, AplikaciaWinEcoSun).DajEditUlohaTyp, AplikaciaWin, oPomocnyObjekt, EditMod.Modif, Nothing)
+        AplikaciaWin.MainForm.SpustEditOknoEditObj(editPravo.UlohaVezba, CType(AplikaciaWin, AplikaciaWinEcoSun).DajEditUlohaTyp, AplikaciaWin, oPomocnyObjekt, EditMod.Modif, Nothing)
     End Sub
 
     Private Sub frmEditAdresa_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -178,7 +178,7 @@ Public Class EditPenaznyDennikBase
         SpolFun.BindXpoLookup(pBLookUpEditDphSadzbaZakladna, "Percento",
                              New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(tDphSadzba),
                                                 DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}=?", "TypDph"),
-                                                                                                eDphTyp.Zakladna)),
+                                                                                                eDphTyp.Základná)),
                              "DphSadzbaZakladna!",
                              {"Percento", "TypDph"}, BindingColPol, 0)
         pBLookUpEditDphSadzbaZakladna.init(EditUnitOfWork, Nothing, pBDateEditDatum, CType(BindingColPol, XPCollectionSun), EditObjectPol,
@@ -190,7 +190,7 @@ Public Class EditPenaznyDennikBase
         SpolFun.BindXpoLookup(pBLookUpEditDphSadzbaZnizena, "Percento", _
                              New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(tDphSadzba), _
                                                 DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}=?", "TypDph"), _
-                                                                                                eDphTyp.Znizena)), _
+                                                                                                eDphTyp.Znížená)), _
                              "DphSadzbaZnizena!", _
                              {"Percento", "TypDph"}, BindingColPol, 0)
         pBLookUpEditDphSadzbaZnizena.init(EditUnitOfWork, Nothing, pBDateEditDatum, CType(BindingColPol, Fw.Data.XPCollectionSun), EditObjectPol, _
@@ -202,7 +202,7 @@ Public Class EditPenaznyDennikBase
         SpolFun.BindXpoLookup(pBLookUpEditDphSadzbaZnizena2, "Percento", _
                              New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(tDphSadzba), _
                                                 DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}=?", "TypDph"), _
-                                                                                                eDphTyp.Znizena)), _
+                                                                                                eDphTyp.Znížená)), _
                              "DphSadzbaZnizena2!", _
                              {"Percento", "TypDph"}, BindingColPol, 0)
         pBLookUpEditDphSadzbaZnizena2.init(EditUnitOfWork, Nothing, pBDateEditDatum, CType(BindingColPol, Fw.Data.XPCollectionSun), EditObjectPol, _
@@ -214,7 +214,7 @@ Public Class EditPenaznyDennikBase
         SpolFun.BindXpoLookup(pBLookUpEditDphSadzbaNulova, "Percento", _
                              New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(tDphSadzba), _
                                                 DevExpress.Data.Filtering.CriteriaOperator.Parse("TypDph=?",
-                                                                                                eDphTyp.Nulova)), _
+                                                                                                eDphTyp.Nulová)), _
                              "DphSadzbaNulova!", _
                              {"Percento", "TypDph"}, BindingColPol, 0)
         pBLookUpEditDphSadzbaNulova.init(EditUnitOfWork, Nothing, pBDateEditDatum, CType(BindingColPol, Fw.Data.XPCollectionSun), EditObjectPol, _
@@ -391,11 +391,11 @@ Public Class EditPenaznyDennikBase
         Dim topic As String = ""
         Dim poradie As String = $"({EditObjectDoklad.Polozky.IndexOf(EditObjectPol) + 1}/{EditObjectDoklad.Polozky.Count})"
         Select Case EditObjectDoklad.AgendaDennik.Kod
-            Case eJUagenda.PokladnicnyDoklad
+            Case eJUagenda.Pokladna
                 topic = $"Pokladničný doklad {poradie}"
-            Case eJUagenda.VypisZBanky
+            Case eJUagenda.Banka
                 topic = $"Výpis z banky {poradie}"
-            Case eJUagenda.InyPrijemVydaj
+            Case eJUagenda.InyPrijem_InyVydaj
                 topic = $"Iný príjem/výdaj {poradie}"
             Case eJUagenda.SocialnyFond
                 topic = $"Sociálny fond {poradie}"
@@ -563,7 +563,7 @@ Public Class EditPenaznyDennikBase
             CType(pBTextEditPoznamka.Properties, RepositoryItemButtonEdit).Buttons(1).ToolTip = "Výber položky z neskladových kariet (prepíše analytický účet) <F3>"
         End If
         If EditMod = Fw.Win.EditMod.eNovy Then
-            If EditObjectDoklad.AgendaDennik.Kod = eJUagenda.VypisZBanky Then
+            If EditObjectDoklad.AgendaDennik.Kod = eJUagenda.Banka Then
                 CType(EditObjectPol, tPenaznyDennik).UplatnenieDPH = eJuUplatnenieDPH.DPHneplatca
             End If
         End If
@@ -674,10 +674,10 @@ Public Class EditPenaznyDennikBase
             ' into the single band that matches the template's rate.
             EditObjectPol.VynulujPoliaDPH()
             Select Case pv?.DphSadzba?.TypDph
-                Case eDphTyp.Zakladna
+                Case eDphTyp.Základná
                     EditObjectPol.DphSadzbaZakladna = pv.DphSadzba
                     EditObjectPol.SpoluZakladna = EditObjectPol.Vydaj + EditObjectPol.Prijem
-                Case eDphTyp.Znizena
+                Case eDphTyp.Znížená
                     ' Reduced rates at Uroven Zakladna go to the first reduced band. All other
                     ' reduced rates go to the second.
                     If pv.DphSadzba.Uroven = eDphUroven.Zakladna Then
@@ -688,19 +688,19 @@ Public Class EditPenaznyDennikBase
                         EditObjectPol.SpoluZnizena2 = EditObjectPol.Vydaj + EditObjectPol.Prijem
                     End If
                 ' A zero rate carries no VAT, so the amount is stored as the zero-band base.
-                Case eDphTyp.Nulova
+                Case eDphTyp.Nulová
                     EditObjectPol.DphSadzbaNulova = pv.DphSadzba
                     EditObjectPol.ZakladNulova = EditObjectPol.Vydaj + EditObjectPol.Prijem
                 Case Else
             End Select
-            If pv.PV = eJUPV.Vydaj Then
+            If pv.PV = eJUPV.Výdaj Then
                 pBCalcEditVydaj.Focus()
             Else
                 pBCalcEditPrijem.Focus()
             End If
             If pv.DphSadzba IsNot Nothing Then
-                If playERP.Visible Then If pv.DphSadzba.Percento <> 0 AndAlso pv.PV = eJUPV.Prijem Then EditObjectPol.ERP = pv.ERP
-                If playZjednoduseny.Visible Then If pv.DphSadzba.Percento <> 0 AndAlso pv.PV = eJUPV.Vydaj Then EditObjectPol.ZjednodusenyDoklad = pv.ZjednodusenyDoklad
+                If playERP.Visible Then If pv.DphSadzba.Percento <> 0 AndAlso pv.PV = eJUPV.Príjem Then EditObjectPol.ERP = pv.ERP
+                If playZjednoduseny.Visible Then If pv.DphSadzba.Percento <> 0 AndAlso pv.PV = eJUPV.Výdaj Then EditObjectPol.ZjednodusenyDoklad = pv.ZjednodusenyDoklad
             End If
             ' The movement name is a fallback note. The template's Nazov overwrites it further
             ' down when it is not empty.
@@ -798,7 +798,7 @@ Public Class EditPenaznyDennikBase
         If pBTextEditPoznamka.Vyber IsNot Nothing Then
             Me.BindingContext(Me.BindingColPol).EndCurrentEdit()
             Dim ua As tUcetAnalytika
-            If EditObjectDoklad.PV = ePoklPohyb.Vydaj Then
+            If EditObjectDoklad.PV = ePoklPohyb.Výdaj Then
                 ua = CType(EditUnitOfWork.GetObjectByOid(Of tKartaNeskladova)(pBTextEditPoznamka.Vyber), tKarta).UcetNeskladovy
             Else
                 ua = CType(EditUnitOfWork.GetObjectByOid(Of tKartaNeskladova)(pBTextEditPoznamka.Vyber), tKarta).UcetVynosovy
@@ -829,10 +829,10 @@ Public Class EditPenaznyDennikBase
 
         Dim pv As eDphPV
         Select Case EditObjectPol.DennikDoklad.PV
-            Case ePoklPohyb.Vydaj
+            Case ePoklPohyb.Výdaj
                 pv = eDphPV.vydaje
 
-            Case ePoklPohyb.Prijem
+            Case ePoklPohyb.Príjem
                 pv = eDphPV.Prijmy
 
             Case ePoklPohyb.Prevod
@@ -842,46 +842,46 @@ Public Class EditPenaznyDennikBase
         If AplikaciaData.PlatcaDPH Then
             Dim q1 As XPQuery(Of tDphSadzba) = EditUnitOfWork.Query(Of tDphSadzba)()
             Dim dzoz As List(Of tDphSadzba) = (From d As tDphSadzba In q1
-                                               Where d.TypDph = eDphTyp.Znizena _
+                                               Where d.TypDph = eDphTyp.Znížená _
                                And (d.PlatnostOd <= Now) _
                                And (d.PlatnostDo >= Now)).ToList()
             Dim q2 As XPQuery(Of tDphSadzba) = EditUnitOfWork.Query(Of tDphSadzba)()
             Dim dzo As List(Of tDphSadzba) = (From d As tDphSadzba In q2
-                                              Where (d.TypDph = eDphTyp.Zakladna _
+                                              Where (d.TypDph = eDphTyp.Základná _
                                And (d.PlatnostOd <= Now) _
                                And (d.PlatnostDo >= Now))).ToList()
 
 
             If EditObjectPol.DphSadzbaNulova Is Nothing Then
-                EditObjectPol.DphSadzbaNulova = EditObject.Uow.FindObject(Of tDphSadzba)(CriteriaOperator.Parse(String.Format("({0} = ?) And ({1} <= ?) And ({2} >= ?)", "TypDph", "PlatnostOd", "PlatnostDo"), eDphTyp.Nulova, Now, Now))
+                EditObjectPol.DphSadzbaNulova = EditObject.Uow.FindObject(Of tDphSadzba)(CriteriaOperator.Parse(String.Format("({0} = ?) And ({1} <= ?) And ({2} >= ?)", "TypDph", "PlatnostOd", "PlatnostDo"), eDphTyp.Nulová, Now, Now))
             End If
             If EditObjectPol.DphSadzbaZnizena Is Nothing And EditObjectPol.DoplnitSadzbuDphAkPrazdna Then
                 ' A rate with this Percento is preferred. If none is valid today, any valid
                 ' reduced rate is used.
                 EditObjectPol.DphSadzbaZnizena = (From z As tDphSadzba In dzoz Where z.Percento = 19).Select(Function(z) z).FirstOrDefault()
-                If EditObjectPol.DphSadzbaZnizena Is Nothing Then EditObjectPol.DphSadzbaZnizena = EditObject.Uow.FindObject(Of tDphSadzba)(CriteriaOperator.Parse(String.Format("({0} = ?) And ({1} <= ?) And ({2} >= ?)", "TypDph", "PlatnostOd", "PlatnostDo"), eDphTyp.Znizena, Now, Now))
+                If EditObjectPol.DphSadzbaZnizena Is Nothing Then EditObjectPol.DphSadzbaZnizena = EditObject.Uow.FindObject(Of tDphSadzba)(CriteriaOperator.Parse(String.Format("({0} = ?) And ({1} <= ?) And ({2} >= ?)", "TypDph", "PlatnostOd", "PlatnostDo"), eDphTyp.Znížená, Now, Now))
             End If
             If EditObjectPol.DphSadzbaZnizena2 Is Nothing And EditObjectPol.DoplnitSadzbuDphAkPrazdna Then
                 EditObjectPol.DphSadzbaZnizena2 = (From z As tDphSadzba In dzoz Where z.Percento = 5).Select(Function(z) z).FirstOrDefault()
-                If EditObjectPol.DphSadzbaZnizena2 Is Nothing Then EditObjectPol.DphSadzbaZnizena2 = EditObject.Uow.FindObject(Of tDphSadzba)(CriteriaOperator.Parse(String.Format("({0} = ?) And ({1} <= ?) And ({2} >= ?)", "TypDph", "PlatnostOd", "PlatnostDo"), eDphTyp.Znizena, Now, Now))
+                If EditObjectPol.DphSadzbaZnizena2 Is Nothing Then EditObjectPol.DphSadzbaZnizena2 = EditObject.Uow.FindObject(Of tDphSadzba)(CriteriaOperator.Parse(String.Format("({0} = ?) And ({1} <= ?) And ({2} >= ?)", "TypDph", "PlatnostOd", "PlatnostDo"), eDphTyp.Znížená, Now, Now))
             End If
             If EditObjectPol.DphSadzbaZakladna Is Nothing And EditObjectPol.DoplnitSadzbuDphAkPrazdna Then
                 EditObjectPol.DphSadzbaZakladna = (From z As tDphSadzba In dzo Where z.Percento = 23).Select(Function(z) z).FirstOrDefault()
-                If EditObjectPol.DphSadzbaZakladna Is Nothing Then EditObjectPol.DphSadzbaZakladna = EditObject.Uow.FindObject(Of tDphSadzba)(CriteriaOperator.Parse(String.Format("({0} = ?) And ({1} <= ?) And ({2} >= ?)", "TypDph", "PlatnostOd", "PlatnostDo"), eDphTyp.Zakladna, Now, Now))
+                If EditObjectPol.DphSadzbaZakladna Is Nothing Then EditObjectPol.DphSadzbaZakladna = EditObject.Uow.FindObject(Of tDphSadzba)(CriteriaOperator.Parse(String.Format("({0} = ?) And ({1} <= ?) And ({2} >= ?)", "TypDph", "PlatnostOd", "PlatnostDo"), eDphTyp.Základná, Now, Now))
             End If
 
             ' For these agendas the supply types of all four bands are overwritten on every
             ' call from the agenda's settings for the document's direction. NastavPrvky calls
             ' this on every UI refresh.
-            If EditObjectDoklad.AgendaDennik.Kod = eJUagenda.PokladnicnyDoklad Or EditObjectDoklad.AgendaDennik.Kod = eJUagenda.VypisZBanky Or EditObjectDoklad.AgendaDennik.Kod = eJUagenda.InyPrijemVydaj Then
-                If EditObjectPol.DennikDoklad.PV = ePoklPohyb.Vydaj Then
+            If EditObjectDoklad.AgendaDennik.Kod = eJUagenda.Pokladna Or EditObjectDoklad.AgendaDennik.Kod = eJUagenda.Banka Or EditObjectDoklad.AgendaDennik.Kod = eJUagenda.InyPrijem_InyVydaj Then
+                If EditObjectPol.DennikDoklad.PV = ePoklPohyb.Výdaj Then
                     EditObjectPol.DphPlnenieZakladna = EditObject.Uow.FindObject(Of tDphPlnenie)(CriteriaOperator.Parse(String.Format("({0} = ?)", "Kod"), EditObjectDoklad.AgendaDennik.DphPlnenieVydaj?.Kod))
                     EditObjectPol.DphPlnenieZnizena = EditObject.Uow.FindObject(Of tDphPlnenie)(CriteriaOperator.Parse(String.Format("({0} = ?)", "Kod"), EditObjectDoklad.AgendaDennik.DphPlnenieVydaj?.Kod))
                     EditObjectPol.DphPlnenieZnizena2 = EditObject.Uow.FindObject(Of tDphPlnenie)(CriteriaOperator.Parse(String.Format("({0} = ?)", "Kod"), EditObjectDoklad.AgendaDennik.DphPlnenieVydaj?.Kod))
                     EditObjectPol.DphPlnenieNulova = EditObject.Uow.FindObject(Of tDphPlnenie)(CriteriaOperator.Parse(String.Format("({0} = ?)", "Kod"), EditObjectDoklad.AgendaDennik.DphPlnenieNulovaVydaj?.Kod))
 
                 End If
-                If EditObjectPol.DennikDoklad.PV = ePoklPohyb.Prijem Then
+                If EditObjectPol.DennikDoklad.PV = ePoklPohyb.Príjem Then
                     EditObjectPol.DphPlnenieZakladna = EditObject.Uow.FindObject(Of tDphPlnenie)(CriteriaOperator.Parse(String.Format("({0} = ?)", "Kod"), EditObjectDoklad.AgendaDennik.DphPlneniePrijem?.Kod))
                     EditObjectPol.DphPlnenieZnizena = EditObject.Uow.FindObject(Of tDphPlnenie)(CriteriaOperator.Parse(String.Format("({0} = ?)", "Kod"), EditObjectDoklad.AgendaDennik.DphPlneniePrijem?.Kod))
                     EditObjectPol.DphPlnenieZnizena2 = EditObject.Uow.FindObject(Of tDphPlnenie)(CriteriaOperator.Parse(String.Format("({0} = ?)", "Kod"), EditObjectDoklad.AgendaDennik.DphPlneniePrijem?.Kod))
@@ -971,7 +971,7 @@ Public Class EditPenaznyDennikBase
     ''' </summary>
     Private Sub pBCalcEditPrijem_Validated(sender As Object, e As EventArgs) Handles pBCalcEditPrijem.Validated, pBCalcEditPrijemCM.Validated
         If EditObjectPol.Prijem <> 0 Or EditObjectPol.PrijemCM <> 0 Then
-            CType(CType(pBLookUpEditXpcPohyb.Properties, RepositoryItemLookUpEditBase).DataSource, XPView).Criteria = CriteriaOperator.Parse(String.Format("{0}=? or {1}=?", "PV", "PV"), eJUPV.Prijem, eJUPV.Oboje)
+            CType(CType(pBLookUpEditXpcPohyb.Properties, RepositoryItemLookUpEditBase).DataSource, XPView).Criteria = CriteriaOperator.Parse(String.Format("{0}=? or {1}=?", "PV", "PV"), eJUPV.Príjem, eJUPV.Oboje)
             If pBLookUpEditPredkont.EditValue Is Nothing AndAlso (BolaPredtymNula(pBCalcEditPrijem) Or BolaPredtymNula(pBCalcEditPrijemCM)) Then
                 EditObjectPol.PohybClenenie = EditUnitOfWork.FindObjectByOid(Of tPohybCleneniePenaznyDennik)(ADE.Nastavenia.Uzivatel.JuPohybCleneniePrijem, False)
             End If
@@ -980,7 +980,7 @@ Public Class EditPenaznyDennikBase
 
     Private Sub pBCalcEditVydaj_Validated(sender As Object, e As EventArgs) Handles pBCalcEditVydaj.Validated, pBCalcEditVydajCM.Validated
         If EditObjectPol.Vydaj <> 0 Or EditObjectPol.VydajCM <> 0 Then
-            CType(CType(pBLookUpEditXpcPohyb.Properties, RepositoryItemLookUpEditBase).DataSource, XPView).Criteria = CriteriaOperator.Parse(String.Format("{0}=? or {1}=?", "PV", "PV"), eJUPV.Vydaj, eJUPV.Oboje)
+            CType(CType(pBLookUpEditXpcPohyb.Properties, RepositoryItemLookUpEditBase).DataSource, XPView).Criteria = CriteriaOperator.Parse(String.Format("{0}=? or {1}=?", "PV", "PV"), eJUPV.Výdaj, eJUPV.Oboje)
             If pBLookUpEditPredkont.EditValue Is Nothing AndAlso (BolaPredtymNula(pBCalcEditVydaj) Or BolaPredtymNula(pBCalcEditVydajCM)) Then
                 EditObjectPol.PohybClenenie = EditUnitOfWork.FindObjectByOid(Of tPohybCleneniePenaznyDennik)(ADE.Nastavenia.Uzivatel.JuPohybClenenieVydaj, False)
             End If
@@ -1058,7 +1058,7 @@ Public Class EditPenaznyDennikBase
     ''' item is appended before the save goes ahead.
     ''' </summary>
     Private Sub EditDennik_BeforeEditObjectSave() Handles Me.BeforeEditObjectSave
-        If EditObjectDoklad.AgendaDennik.Kod = eJUagenda.PokladnicnyDoklad Then
+        If EditObjectDoklad.AgendaDennik.Kod = eJUagenda.Pokladna Then
             With EditObjectDoklad.AgendaDennik
                 If Not .Devizova Then
                     Dim lst = (From x As tPenaznyDennik In EditObjectDoklad.Polozky

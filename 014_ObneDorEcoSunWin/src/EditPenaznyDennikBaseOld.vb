@@ -327,11 +327,11 @@ Public Class EditPenaznyDennikBaseOld
                                                  Me.EditObjectDoklad.Polozky.Count)
         ' An agenda not listed here leaves the title empty.
         Select Case Me.EditObjectDoklad.AgendaDennik.Kod
-            Case eJUagenda.PokladnicnyDoklad
+            Case eJUagenda.Pokladna
                 Titulok = String.Format("Pokladničný doklad {0}", AutoNadpis)
-            Case eJUagenda.VypisZBanky
+            Case eJUagenda.Banka
                 Titulok = String.Format("Výpis z banky {0}", AutoNadpis)
-            Case eJUagenda.InyPrijemVydaj
+            Case eJUagenda.InyPrijem_InyVydaj
                 Titulok = String.Format("Iný príjem/výdaj {0}", AutoNadpis)
             Case eJUagenda.SocialnyFond
                 Titulok = String.Format("Sociálny fond {0}", AutoNadpis)
@@ -445,7 +445,7 @@ Public Class EditPenaznyDennikBaseOld
             Else
                 ' In currency mode, focus goes to the CM amount that matches the document
                 ' direction.
-                If Me.EditObjectDoklad.PV = ePoklPohyb.Vydaj Then
+                If Me.EditObjectDoklad.PV = ePoklPohyb.Výdaj Then
                     Me.ActiveControl = Me.pBCalcEditVydajCM
                 Else
                     Me.ActiveControl = Me.pBCalcEditPrijemCM
@@ -568,7 +568,7 @@ Public Class EditPenaznyDennikBaseOld
         If Not Me.pBTextEditPoznamka.Vyber Is Nothing Then
             Me.BindingContext(Me.BindingColPol).EndCurrentEdit()
             Dim nUcetAnalytika As tUcetAnalytika
-            If Me.EditObjectDoklad.PV = ePoklPohyb.Vydaj Then
+            If Me.EditObjectDoklad.PV = ePoklPohyb.Výdaj Then
                 nUcetAnalytika =
                     CType(Me.EditUnitOfWork.GetObjectByOid(Of tKartaNeskladova)(Me.pBTextEditPoznamka.Vyber), tKarta).
                         UcetNeskladovy
@@ -607,9 +607,9 @@ Public Class EditPenaznyDennikBaseOld
         Else
             Dim nDphPV As eDphPV
             Select Case Me.EditObjectPol.DennikDoklad.PV
-                Case ePoklPohyb.Prijem
+                Case ePoklPohyb.Príjem
                     nDphPV = eDphPV.CislovkaPrijem
-                Case ePoklPohyb.Vydaj
+                Case ePoklPohyb.Výdaj
                     nDphPV = eDphPV.CislovkaVydaj
                 Case ePoklPohyb.Storno
                     nDphPV = eDphPV.CiselnikNeuctuje

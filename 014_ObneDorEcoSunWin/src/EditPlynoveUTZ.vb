@@ -35,14 +35,14 @@ Public Class EditPlynoveUTZ
     Private Sub InitProperties()
         ' The kind is set before binding because the group lookup below lists only groups of this
         ' same kind.
-        CType(EditObject, tZariadenie).DruhUtz = EnumDruhUTZ.ZariadeniePlynove
-        oPomocnyObjekt = EnumDruhUTZ.ZariadeniePlynove
+        CType(EditObject, tZariadenie).DruhUtz = EnumDruhUTZ.Plynové
+        oPomocnyObjekt = EnumDruhUTZ.Plynové
 
         BTextEditEANEvidencneCislo.Init(EditUnitOfWork, GetType(tZariadenie), NameOf(tZariadenie.EvidencneCislo))
         BindXpoTextEdit(BTextEditEANEvidencneCislo, NameOf(tZariadenie.EvidencneCislo))
         BindXpoTextEdit(BTextEditNazov, NameOf(tZariadenie.Nazov))
         BindXpoTextEdit(BTextEditVyrobneCislo, NameOf(tZariadenie.SerioveCislo))
-        BindXpoLookup(BLookUpEditXnoSkupina, NameOf(tZariadenie.SkupinaKod), New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaUtz), CriteriaOperator.Parse(NameOf(tSkupinaUtz.DruhUtz) & " = ?", EnumDruhUTZ.ZariadeniePlynove)), NameOf(tZariadenie.SkupinaUtz) & "!", {NameOf(tSkupinaUtz.SkupinaKod), NameOf(tSkupinaUtz.SkupinaNazov)})
+        BindXpoLookup(BLookUpEditXnoSkupina, NameOf(tZariadenie.SkupinaKod), New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaUtz), CriteriaOperator.Parse(NameOf(tSkupinaUtz.DruhUtz) & " = ?", EnumDruhUTZ.Plynové)), NameOf(tZariadenie.SkupinaUtz) & "!", {NameOf(tSkupinaUtz.SkupinaKod), NameOf(tSkupinaUtz.SkupinaNazov)})
         BindXpoDateEdit(BDateEditDatumZaradenia, NameOf(tZariadenie.DatumZaradenia))
         BindXpoGridLookup(BGridLookUpEditXnoOrganizacia, NameOf(tOrganizacia.Nazov), New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOrganizacia)), NameOf(tZariadenie.Organizacia) & "!", {NameOf(tOrganizacia.Nazov), tOrganizacia.Fields.PostovaAdresa.CelaAdresa.PropertyName}, 0)
         BindXpoGridLookup(BGridLookUpEditXnoPrevadzka, NameOf(tPrevadzka.Nazov), New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tPrevadzka)), NameOf(tZariadenie.Prevadzka) & "!", {NameOf(tPrevadzka.Nazov)}, 0)
@@ -243,7 +243,7 @@ Public Class EditPlynoveUTZ
     Private Sub BSimpleButtonHarmonogramPrehliadok_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BSimpleButtonHarmonogramPrehliadok.Click
         ' Inspection definitions are generated from the chosen gas group into the device's own
         ' definition collection.
-        SpolocneFunkcieUtz.GenerujDefiniciePrehliadok(EditObject, NameOf(EnumDruhUTZ.ZariadeniePlynove), CType(EditObject, tZariadenie).SkupinaUtz, CType(EditObject, tUtzZariadeniePlynove).DefiniciePrehliadok)
+        SpolocneFunkcieUtz.GenerujDefiniciePrehliadok(EditObject, NameOf(EnumDruhUTZ.Plynové), CType(EditObject, tZariadenie).SkupinaUtz, CType(EditObject, tUtzZariadeniePlynove).DefiniciePrehliadok)
     End Sub
     ''' <summary>
     ''' The group lookup stays editable only while the device has no inspection definitions. Once at

@@ -271,7 +271,7 @@ Partial Public Class EditPokladnicnyDoklad
     ''' at 40.
     ''' </summary>
     Private Sub ZmenIndex(predkont As tPredkontaciaPU, cislo As Integer)
-        If BLookUpEditPredkont.EditValue IsNot Nothing AndAlso predkont?.PV = ePoklPohyb.Prijem Then
+        If BLookUpEditPredkont.EditValue IsNot Nothing AndAlso predkont?.PV = ePoklPohyb.Príjem Then
             BCalcEditPrijem.EnterIndex = 0
             BCalcEditPrijem.EnterStop = False
             BCalcEditVydaj.EnterIndex = cislo

@@ -340,7 +340,7 @@ Partial Public Class EditPosta
         Me.UPanelGridUlohy.SpravcaRozlozeni = Nothing
         Me.UPanelGridUlohy.StlpcePostFix = Nothing
         Me.UPanelGridUlohy.StlpcePostFixPivot = Nothing
-        Me.UPanelGridUlohy.Typ = ObneDor.EcoSun.Data.eTypPripadu.NEURCENY
+        Me.UPanelGridUlohy.Typ = ObneDor.EcoSun.Data.eTypPripadu.Nič
         Me.UPanelGridUlohy.Uow = Nothing
         Me.UPanelGridUlohy.UseQuickSearch = True
         Me.UPanelGridUlohy.ZakazKopia = False

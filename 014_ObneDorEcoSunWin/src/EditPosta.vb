@@ -250,7 +250,7 @@ Partial Public Class EditPosta
     End Sub
 
     Private Sub NastavPrijataOdoslanaPOsta()
-        If CType(EditObject, tPosta).TypPosty = eTypPosty.Odoslana Then
+        If CType(EditObject, tPosta).TypPosty = eTypPosty.Odoslaná Then
             LayoutControlItem20.Text = My.Resources.Pro_EditPosta_Komu
             LayoutControlGroup4.CaptionImage = My.Resources.MailOut
             LayoutControlGroup4.Text = My.Resources.MdiNavPostaOdoslana

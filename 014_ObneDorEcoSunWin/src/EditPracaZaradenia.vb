@@ -25,12 +25,12 @@ Public Class EditPracaZaradenia
     End Sub
 
     Private Sub InitProperties()
-        Me.BindXpoTextEdit(BTextEditPopis, tPracaZaradenie.Fields.Popis.PropertyName)
-        Me.BindXpoDateEdit(BDateEditDatum, tPracaZaradenie.Fields.Datum.PropertyName)
+        Me.BindXpoTextEdit(BTextEditPopis, NameOf(tPracaZaradenie.Popis))
+        Me.BindXpoDateEdit(BDateEditDatum, NameOf(tPracaZaradenie.Datum))
         ' Both lookup lists load through EditUnitOfWork, the same session as the edited record, so
         ' XPO can store a picked class or work type as its reference.
-        Me.BindXpoLookup(BLookUpTrieda, tPracaZaradenie.Fields.IDTriedy.PropertyName, New XPCollectionSun(Me.EditUnitOfWork, GetType(tPracaTrieda)), tPracaZaradenie.Fields.Trieda.PropertyName & "!", tPracaTrieda.Fields.IDTriedy.PropertyName, tPracaTrieda.Fields.Sadzba.PropertyName, tPracaTrieda.Fields.Popis.PropertyName)
-        Me.BindXpoLookup(BLookUpEditXnoPost, tDruhPrace.Fields.Nazov.PropertyName, New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhPrace)), tPracaZaradenie.Fields.DruhPrace.PropertyName & "!", tDruhPrace.Fields.Nazov.PropertyName, tDruhPrace.Fields.Popis.PropertyName)
+        Me.BindXpoLookup(BLookUpTrieda, NameOf(tPracaZaradenie.IDTriedy), New XPCollectionSun(Me.EditUnitOfWork, GetType(tPracaTrieda)), NameOf(tPracaZaradenie.Trieda) & "!", NameOf(tPracaTrieda.IDTriedy), NameOf(tPracaTrieda.Sadzba), NameOf(tPracaTrieda.Popis))
+        Me.BindXpoLookup(BLookUpEditXnoPost, tDruhPrace.Fields.Nazov.PropertyName, New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhPrace)), NameOf(tPracaZaradenie.DruhPrace) & "!", tDruhPrace.Fields.Nazov.PropertyName, tDruhPrace.Fields.Popis.PropertyName)
 
         Me.InitPanels()
     End Sub

@@ -164,14 +164,14 @@ Public Class EditPrehliadkaUTZ : Inherits _frmEditDetail
             If DataSpolFun.MaHodnotu(Prvok) Then
                 Dim value As enumUdajePrehliadkyUTZ = CType(Prvok, enumUdajePrehliadkyUTZ)
                 Select Case value
-                    Case enumUdajePrehliadkyUTZ.None
+                    Case enumUdajePrehliadkyUTZ.Nič
                     Case enumUdajePrehliadkyUTZ.Prehliadka
                         ZostavaCB2 &= "Prehliadka"
-                    Case enumUdajePrehliadkyUTZ.DruhUTZ
+                    Case enumUdajePrehliadkyUTZ.Druh_UTZ
                         If Zariadenie IsNot Nothing Then
                             ZostavaCB2 &= Zariadenie.DruhUtz.ToString()
                         End If
-                    Case enumUdajePrehliadkyUTZ.DruhPrehliadky
+                    Case enumUdajePrehliadkyUTZ.Druh_prehliadky
                         ' When the inspection comes from a definition, that definition's kind and
                         ' performer take precedence over the fields on the inspection itself.
                         If EditObjectPrehliadka.DefiniciaPrehliadky IsNot Nothing Then
@@ -179,23 +179,23 @@ Public Class EditPrehliadkaUTZ : Inherits _frmEditDetail
                         Else
                             If EditObjectPrehliadka.DruhPrehliadky IsNot Nothing Then ZostavaCB2 &= EditObjectPrehliadka.DruhPrehliadky.Nazov
                         End If
-                    Case enumUdajePrehliadkyUTZ.VykonavatelPrehliadky
+                    Case enumUdajePrehliadkyUTZ.Vykonávateľ_prehliadky
                         If EditObjectPrehliadka.DefiniciaPrehliadky IsNot Nothing Then
                             If EditObjectPrehliadka.DefiniciaPrehliadky.Definicia.VykonavatelPrehliadky IsNot Nothing Then ZostavaCB2 &= EditObjectPrehliadka.DefiniciaPrehliadky.Definicia.VykonavatelPrehliadky.Vykonavatel
                         Else
                             If EditObjectPrehliadka.VykonavatelPrehliadky IsNot Nothing Then ZostavaCB2 &= EditObjectPrehliadka.VykonavatelPrehliadky.Vykonavatel
                         End If
-                    Case enumUdajePrehliadkyUTZ.EvidencneCislo
+                    Case enumUdajePrehliadkyUTZ.Evidenčné_číslo_zariadenia
                         If Zariadenie IsNot Nothing Then ZostavaCB2 &= Zariadenie.EvidencneCislo
-                    Case enumUdajePrehliadkyUTZ.Nazov
+                    Case enumUdajePrehliadkyUTZ.Názov_zariadenia
                         If Zariadenie IsNot Nothing Then ZostavaCB2 &= Zariadenie.Nazov
-                    Case enumUdajePrehliadkyUTZ.Organizacia
+                    Case enumUdajePrehliadkyUTZ.Organizácia
                         If Zariadenie IsNot Nothing AndAlso Zariadenie.Organizacia IsNot Nothing Then ZostavaCB2 &= Zariadenie.Organizacia.Nazov
                 End Select
                 ' Every non-None slot except slot 6 gets a trailing separator, even when it added
                 ' no text. With slots 1–2 set, a separator of " - " and slots 3–6 empty, the
                 ' result is "Prehliadka - X - ".
-                If value <> enumUdajePrehliadkyUTZ.None AndAlso intPocetCB2 <> 6 Then
+                If value <> enumUdajePrehliadkyUTZ.Nič AndAlso intPocetCB2 <> 6 Then
                     ZostavaCB2 &= CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.UtzOddelovacUdajov
                 End If
             End If

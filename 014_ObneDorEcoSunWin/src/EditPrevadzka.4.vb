@@ -154,7 +154,7 @@ Partial Public Class EditPrevadzka
 
     ' Only a new number gets its type preset. An existing number keeps the type it already has.
     If EditFormX.EditMod = EditMod.Add Then
-      EditFormX.BLookUpTypCisla.EditValue = EditUnitOfWork.FindObject(GetType(tTypCisla), CriteriaOperator.Parse("TypID=?", eTypCisla.Telefon))
+      EditFormX.BLookUpTypCisla.EditValue = EditUnitOfWork.FindObject(GetType(tTypCisla), CriteriaOperator.Parse("TypID=?", eTypCisla.Telefón))
     End If
 
     ' The type is locked in both add and edit mode. Collection changes are routed to a list by
@@ -210,7 +210,7 @@ Partial Public Class EditPrevadzka
         ' A number without a type is not routed to any list.
         If Not lTypCisla Is Nothing Then
           Select Case CType(lTypCisla.TypID, eTypCisla)
-            Case eTypCisla.Telefon
+            Case eTypCisla.Telefón
               BLookUpEditXnoTelefon.AktualizujDataSource(sender, e)
             Case eTypCisla.Mobil
               BLookUpEditXnoMobil.AktualizujDataSource(sender, e)

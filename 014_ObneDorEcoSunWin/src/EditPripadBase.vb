@@ -659,7 +659,7 @@ Public Class EditPripadBase
     Private Sub EditDoklad_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim ob As tKategoriaPripadu = Nothing
         If Not Systemove.IsDesignMode Then
-            If (pBLookUpStavUctovny IsNot Nothing) Then BindXpoLookupView(pBLookUpStavUctovny, tStavUctovny.Fields.Nazov.PropertyName, GetView(Of tStavUctovny)(), NameOf(tPripad.StavUctovny) & "!", {tStavUctovny.Fields.Nazov.PropertyName})
+            If (pBLookUpStavUctovny IsNot Nothing) Then BindXpoLookupView(pBLookUpStavUctovny, NameOf(tStavUctovny.Nazov), GetView(Of tStavUctovny)(), NameOf(tPripad.StavUctovny) & "!", {NameOf(tStavUctovny.Nazov)})
 
             If pBLookUpStav IsNot Nothing Then
                 ' Offers states of the case's type plus states with Typ -1, which belong to every
@@ -689,7 +689,7 @@ Public Class EditPripadBase
 
             ' Bound to StavUctovny, the same property as pBLookUpStavUctovny, so both editors show
             ' one value.
-            If (pBLookUpStav2 IsNot Nothing) Then BindXpoLookupView(pBLookUpStav2, tStavUctovny.Fields.Nazov.PropertyName, GetView(Of tStavUctovny)(), NameOf(tPripad.StavUctovny) & "!", {tStavUctovny.Fields.Nazov.PropertyName})
+            If (pBLookUpStav2 IsNot Nothing) Then BindXpoLookupView(pBLookUpStav2, NameOf(tStavUctovny.Nazov), GetView(Of tStavUctovny)(), NameOf(tPripad.StavUctovny) & "!", {NameOf(tStavUctovny.Nazov)})
 
             If (pBLookUpKategoria IsNot Nothing) Then NastavBindingKategoriePripadu(Me.EditObjectPripad.Typ)
             If (pBLookUpKategoria2 IsNot Nothing) Then BindXpoLookupView(pBLookUpKategoria2, tKategoriaPripadu2.Fields.Nazov.PropertyName, GetView(Of tKategoriaPripadu2)(CriteriaOperator.Parse("Typ=?", Me.EditObjectPripad.Typ), Nothing), NameOf(tPripad.Kategoria2) & "!", {tKategoriaPripadu2.Fields.Nazov.PropertyName})
@@ -698,7 +698,7 @@ Public Class EditPripadBase
             If (pBLookUpPodkategoria IsNot Nothing) Then
                 ' The subcategory list cascades from the category lookup through the Kategoria
                 ' member.
-                BindXpoLookupView(pBLookUpPodkategoria, tPodKategoriaPripadu.Fields.Nazov.PropertyName, GetView(Of tPodKategoriaPripadu)(), NameOf(tPripad.PodKategoria) & "!", {tPodKategoriaPripadu.Fields.Nazov.PropertyName, "$" & NameOf(tPripad.Kategoria)})
+                BindXpoLookupView(pBLookUpPodkategoria, NameOf(tPodKategoriaPripadu.Nazov), GetView(Of tPodKategoriaPripadu)(), NameOf(tPripad.PodKategoria) & "!", {NameOf(tPodKategoriaPripadu.Nazov), "$" & NameOf(tPripad.Kategoria)})
                 pBLookUpPodkategoria.CascadingOwner = pBLookUpKategoria
                 pBLookUpPodkategoria.Properties.CascadingMember = NameOf(tPripad.Kategoria)
             End If

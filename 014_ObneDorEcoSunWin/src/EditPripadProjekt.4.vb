@@ -349,13 +349,13 @@ Partial Public Class EditPripadProjekt
         If AplikaciaData.SpolocneAppData.AldeRix Then
             'aby pri prezeraci na stavech nebolo mozne robit akcie nad chronologiou
 
-            If EditObjectPripad.TypPristupu = eTypPristupuZodpovedny.Vlastnik _
+            If EditObjectPripad.TypPristupu = eTypPristupuZodpovedny.Vlastník _
                Or EditObjectPripad.TypPristupu = eTypPristupuZodpovedny.ZadavatelFinalny _
-               Or EditObjectPripad.TypPristupu = eTypPristupuZodpovedny.Nic Then
+               Or EditObjectPripad.TypPristupu = eTypPristupuZodpovedny.Nič Then
                 ' Owner, final requester and no-access users get every control locked. Other
                 ' access types keep editable controls.
                 Me.SetReadOnlyOnAllControls(Me, True)
-                If EditObjectPripad.TypPristupu = eTypPristupuZodpovedny.Vlastnik Then
+                If EditObjectPripad.TypPristupu = eTypPristupuZodpovedny.Vlastník Then
                     ' This runs after the lock-all call so the owner can still change the state.
                     ' In the reverse order the lookup would be locked again.
                     Me.BLookUpStav.ReadOnly = False

@@ -19,7 +19,7 @@ Partial Public Class EditPripadReklamacia
     End Sub
     Private Sub InitProperties()
         ' Marks this form as the complaint layout of a case.
-        Me.TypLayout = CInt(eTypPripadu.Reklamacia)
+        Me.TypLayout = CInt(eTypPripadu.Reklamácia)
         pBGridLookUpEditOrganizacia = Me.BGridLookUpEditOrganizacia
         pBSearchLookUpEditPartner = Me.BSearchLookUpEditPartner
         pBTextEditCislo = Me.BTextEditCislo
@@ -220,7 +220,7 @@ Partial Public Class EditPripadReklamacia
     Public Overrides Sub NastavOpravneniaOpravaNovy()
         ' The base permission setup runs only when the edited case is a complaint. For any other
         ' type this override does nothing. The CType throws if EditObject is not a tPripad.
-        If CType(EditObject, tPripad).Typ = eTypPripadu.Reklamacia Then
+        If CType(EditObject, tPripad).Typ = eTypPripadu.Reklamácia Then
             MyBase.NastavOpravneniaOpravaNovy()
         End If
     End Sub

@@ -102,7 +102,7 @@ Partial Public Class EditPripadSchvalovanie
     Public Overrides Sub NastavOpravneniaOpravaNovy()
         ' Base edit permissions are applied only to approval cases. For any other case type this
         ' override leaves them unset.
-        If CType(EditObject, tPripad).Typ = eTypPripadu.Schvalovanie Then
+        If CType(EditObject, tPripad).Typ = eTypPripadu.Schvaľovanie Then
             MyBase.NastavOpravneniaOpravaNovy()
         End If
     End Sub

@@ -64,9 +64,9 @@ Partial Public Class EditProjekt
             Case Data.eTypPripadu.Obchod : MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadObchod
             Case Data.eTypPripadu.Projekt : MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadProjekt
             Case Data.eTypPripadu.Servis : MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadServis
-            Case Data.eTypPripadu.Schvalovanie : MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadSchvalovanie
-            Case Data.eTypPripadu.Zakazka : MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadZakazka
-            Case Data.eTypPripadu.Reklamacia : MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadReklamacia
+            Case Data.eTypPripadu.Schvaľovanie : MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadSchvalovanie
+            Case Data.eTypPripadu.Zákazka : MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadZakazka
+            Case Data.eTypPripadu.Reklamácia : MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadReklamacia
         End Select
 
 

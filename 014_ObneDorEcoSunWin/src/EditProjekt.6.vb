@@ -219,11 +219,11 @@ Partial Public Class EditProjekt
 
         'Tu sa dopracovali vymazali typy pripadu
         If Not CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.CrmModulyProjekty Then ImageComboBoxEditTyp.OdstranItem(eTypPripadu.Projekt)
-        If Not CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.CrmModulyObchodnePripady Then ImageComboBoxEditTyp.OdstranItem(eTypPripadu.ObchodnyPripad)
-        If Not CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.CrmModulyServisnePripady Then ImageComboBoxEditTyp.OdstranItem(eTypPripadu.ServisnyPripad)
-        If Not CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.CrmModulySchvalovanie Then ImageComboBoxEditTyp.OdstranItem(eTypPripadu.Schvalovanie)
-        If Not CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.CrmModulyZakazky Then ImageComboBoxEditTyp.OdstranItem(eTypPripadu.Zakazky)
-        If Not CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.CrmModulyReklamacie Then ImageComboBoxEditTyp.OdstranItem(eTypPripadu.Reklamacia)
+        If Not CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.CrmModulyObchodnePripady Then ImageComboBoxEditTyp.OdstranItem(eTypPripadu.Obchod)
+        If Not CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.CrmModulyServisnePripady Then ImageComboBoxEditTyp.OdstranItem(eTypPripadu.Servis)
+        If Not CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.CrmModulySchvalovanie Then ImageComboBoxEditTyp.OdstranItem(eTypPripadu.Schvaľovanie)
+        If Not CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.CrmModulyZakazky Then ImageComboBoxEditTyp.OdstranItem(eTypPripadu.Zákazka)
+        If Not CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.CrmModulyReklamacie Then ImageComboBoxEditTyp.OdstranItem(eTypPripadu.Reklamácia)
 
         ' Categories are refreshed after the removals, so they match the types still offered.
         AktualizujKategorie(ImageComboBoxEditTyp)
@@ -262,7 +262,7 @@ Partial Public Class EditProjekt
             If ParentObject Is Nothing Then
                 ImageComboBoxEditTyp.Enabled = False
             ElseIf ParentObject.GetType Is GetType(tPripad) Then
-                ImageComboBoxEditTyp.EditValue = eTypPripadu.ObchodnyPripad
+                ImageComboBoxEditTyp.EditValue = eTypPripadu.Obchod
                 ImageComboBoxEditTyp.Enabled = False
             Else
                 'pri type Objekte sa to byt nemalo
@@ -271,7 +271,7 @@ Partial Public Class EditProjekt
         End If
 
         ' ak je nacitany objekt typu reklamacia
-        If EditObjectProjekt.Typ = eTypPripadu.Reklamacia Then
+        If EditObjectProjekt.Typ = eTypPripadu.Reklamácia Then
             ' A complaint case hides the detail groups and relabels the description as the
             ' complaint reason.
             GroupPodrobnosti.Visibility = LayoutVisibility.Never

@@ -26,7 +26,7 @@ Partial Public Class EditProjekt
 
         Select Case aTypPripadu
 
-            Case eTypPripadu.ObchodnyPripad
+            Case eTypPripadu.Obchod
                 Me.Icon = My.Resources.BO_lead1
                 Me.GroupProjekt.CaptionImage = My.Resources.BO_Lead
                 Me.GroupProjekt.Text = My.Resources.Obchodný_prípad
@@ -38,7 +38,7 @@ Partial Public Class EditProjekt
 
                 LayoutControlGroup7.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
-            Case eTypPripadu.ServisnyPripad
+            Case eTypPripadu.Servis
                 Me.Icon = My.Resources.BO_servis1
                 Me.GroupProjekt.CaptionImage = My.Resources.BO_servis
                 Me.GroupProjekt.Text = My.Resources.Servisný_prípad
@@ -53,13 +53,13 @@ Partial Public Class EditProjekt
                 Me.GroupProjekt.Text = AplikaciaData.DajTextHotel(My.Resources.Projekt, My.Resources.Akcia)
                 LayoutControlGroup7.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
-            Case eTypPripadu.Schvalovanie
+            Case eTypPripadu.Schvaľovanie
                 Me.Icon = My.Resources.document_check1
                 Me.GroupProjekt.CaptionImage = My.Resources.document_check
                 Me.GroupProjekt.Text = My.Resources.Schvaľovanie
                 LayoutControlGroup7.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
-            Case eTypPripadu.Zakazka
+            Case eTypPripadu.Zákazka
                 Me.Icon = My.Resources.zakazka1
                 Me.GroupProjekt.CaptionImage = My.Resources.zakazka
                 Me.GroupProjekt.Text = My.Resources.Zákazka
@@ -67,7 +67,7 @@ Partial Public Class EditProjekt
                 LayoutControlGroup7.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
             ' Unlike the other types, group 7's visibility is left as it was.
-            Case eTypPripadu.Reklamacia
+            Case eTypPripadu.Reklamácia
                 Me.Icon = My.Resources.reklamacia1
                 Me.GroupProjekt.CaptionImage = My.Resources.reklamacia
                 Me.GroupProjekt.Text = My.Resources.Reklamácia
@@ -351,7 +351,7 @@ Partial Public Class EditProjekt
         Dim aLabelOrg As String = String.Empty
 
         ' The type of complaint matters only for complaint cases.
-        If EditObjectProjekt.Typ <> eTypPripadu.Reklamacia Then Exit Sub
+        If EditObjectProjekt.Typ <> eTypPripadu.Reklamácia Then Exit Sub
 
         ' zakaznik, organizacia dodavatel
 

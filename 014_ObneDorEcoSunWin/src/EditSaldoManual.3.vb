@@ -33,7 +33,7 @@ Partial Public Class EditSaldoManual
                 If vPol.ManualneZadane Then
                     If vPol.Typ = eSaldoPolTyp.Predpis Then
                         ManualPredpis = vPol
-                    ElseIf vPol.Typ = eSaldoPolTyp.Uhrada Then
+                    ElseIf vPol.Typ = eSaldoPolTyp.Úhrada Then
                         ManualUhrada = vPol
                     End If
                 End If
@@ -82,7 +82,7 @@ Partial Public Class EditSaldoManual
             If ManualUhrada Is Nothing Then
                 ManualUhrada = New tSaldoPol(Saldo.Session)
                 ManualUhrada.Saldo = Saldo
-                ManualUhrada.Typ = eSaldoPolTyp.Uhrada
+                ManualUhrada.Typ = eSaldoPolTyp.Úhrada
                 ManualUhrada.ManualneZadane = True
                 ManualUhrada.Datum = Now
                 Saldo.Polozky.Add(ManualUhrada)
@@ -91,7 +91,7 @@ Partial Public Class EditSaldoManual
 
         ' Undefined is removed from the agenda list below, so it could not be displayed.
         ' Pohladavka is used instead.
-        If Saldo.Agenda = eSaldoAgenda.Undefined Then
+        If Saldo.Agenda = eSaldoAgenda.Nešpecifikované Then
             Saldo.Agenda = eSaldoAgenda.Pohladavka
         End If
 
@@ -122,7 +122,7 @@ Partial Public Class EditSaldoManual
         SpolFun.BindImageComboBoxEditEnum(BLookUpEditAgenda, GetType(eSaldoAgenda), "Agenda", Saldo, False)
         ' Osoat and SocPoist cannot be picked here. The save handler still maps them if the item
         ' already carries one.
-        BLookUpEditAgenda.OdstranItem(eSaldoAgenda.Undefined, eSaldoAgenda.Osoat, eSaldoAgenda.SocPoist)
+        BLookUpEditAgenda.OdstranItem(eSaldoAgenda.Nešpecifikované, eSaldoAgenda.Osoat, eSaldoAgenda.SocPoist)
 
         BindSearchLookUpEditLinq(BSearchLookUpEditOrganizacia, "Nazov", GetQuery(Of tOrganizacia)(), $"{NameOf(Saldo.Organizacia)}!", SpolFunES.GetStlpceOrganizacia(AplikaciaData), 750, 0)
 
@@ -309,7 +309,7 @@ Partial Public Class EditSaldoManual
             Case eSaldoAgenda.Pohladavka,
                  eSaldoAgenda.SocPoist,
                  eSaldoAgenda.VystDoZvazCesta
-                Saldo.Typ = eTypNorritec.Pohladavka
+                Saldo.Typ = eTypNorritec.Pohľadávky
             Case eSaldoAgenda.Dodavatelka,
                  eSaldoAgenda.Osoat,
                  eSaldoAgenda.PrijmutaDoZvazCesta
@@ -319,7 +319,7 @@ Partial Public Class EditSaldoManual
             Case eSaldoAgenda.PrijataVystavena
                 Saldo.Typ = eTypNorritec.PrijataVystavena
             Case Else
-                Saldo.Typ = eTypNorritec.Undefined
+                Saldo.Typ = eTypNorritec.Žiadne
         End Select
 
 

@@ -137,7 +137,7 @@ Partial Public Class EditSaldoUhrada
             ' added to its Polozky before any amounts are filled in.
             dwn.Saldo = EditSaldo
             EditSaldo.Polozky.Add(dwn)
-            dwn.Typ = eSaldoPolTyp.Uhrada
+            dwn.Typ = eSaldoPolTyp.Úhrada
             ' Pre-fills the outstanding amount with the sign of the charge. Predpis 100 and Uhrada
             ' 30 give 70. Predpis -100 and Uhrada -30 give -70. A zero charge leaves the amount as
             ' it is.

@@ -368,7 +368,7 @@ Partial Public Class EditSaldoUhrada
 
     Private Sub AktualizujKR()
         If EditSaldo?.CudziaMena Then
-            If (EditSaldo?.Typ = eTypNorritec.Pohladavka OrElse EditSaldo?.Typ = eTypNorritec.Zavazok) Then
+            If (EditSaldo?.Typ = eTypNorritec.Pohľadávky OrElse EditSaldo?.Typ = eTypNorritec.Záväzky) Then
                 dwn.AktualizujKR(FormShown)
             End If
         End If
@@ -419,7 +419,7 @@ Partial Public Class EditSaldoUhrada
             dwn.CisloDokladu = If(dokladPe.Typ.BezhotovostnaPlatba AndAlso DokladPol IsNot Nothing, DokladPol.CisloDokladu, dokladPe.CisloFa)
             ' A new payment here defaults to cash.
             If EditMod = EditMod.Insert Then
-                dwn.FormaUhrady = eFormaUhrady.Hotovost
+                dwn.FormaUhrady = eFormaUhrady.HOT
             End If
             BLookUpEditDruh.Enabled = False
             BTextEditCisloUhrady.Enabled = False

@@ -32,15 +32,15 @@ Partial Public Class EditSaldoUhrada
                 ' Bind the KR editors only once. PrepocitajSumy runs repeatedly, and rebinding
                 ' would fail or duplicate bindings.
                 If BLookUpEditDruhKR.DataBindings.Count = 0 Then
-                    BindXpoLookupView(BLookUpEditDruhKR, "Druh", GetView(Of tDruhUctDokladu)(), BindProperty(tSaldoPol.Fields.DruhDokladu.PropertyName), New String() {tDruhUctDokladu.Fields.Druh.PropertyName, tDruhUctDokladu.Fields.Nazov.PropertyName}, EditSaldoKR, 0, -1, bLookUpEditBase.BindProperty)
-                    BindXpoTextEdit(BTextEditCisloKR, tSaldoPol.Fields.CisloDokladu.PropertyName, EditSaldoKR, EditSaldoKR, False)
+                    BindXpoLookupView(BLookUpEditDruhKR, "Druh", GetView(Of tDruhUctDokladu)(), BindProperty(NameOf(tSaldoPol.DruhDokladu)), New String() {tDruhUctDokladu.Fields.Druh.PropertyName, tDruhUctDokladu.Fields.Nazov.PropertyName}, EditSaldoKR, 0, -1, bLookUpEditBase.BindProperty)
+                    BindXpoTextEdit(BTextEditCisloKR, NameOf(tSaldoPol.CisloDokladu), EditSaldoKR, EditSaldoKR, False)
                     If IsJU Then
-                        BindXpoLookupView(BLookUpEditUcetKR, tSaldoPol.Fields.DruhPohybu.PropertyName, GetView(Of tPohybCleneniePenaznyDennik)(), tSaldoPol.Fields.PohybClenenieOid.PropertyName, New String() {tSaldoPol.Fields.DruhPohybu.PropertyName, tSaldoPol.Fields.NazovPohybu.PropertyName}, EditSaldoKR, 0, -1, bLookUpEditBase.BindProperty)
+                        BindXpoLookupView(BLookUpEditUcetKR, NameOf(tSaldoPol.DruhPohybu), GetView(Of tPohybCleneniePenaznyDennik)(), NameOf(tSaldoPol.PohybClenenieOid), New String() {NameOf(tSaldoPol.DruhPohybu), NameOf(tSaldoPol.NazovPohybu)}, EditSaldoKR, 0, -1, bLookUpEditBase.BindProperty)
                     Else
-                        BindXpoLookupView(BLookUpEditUcetKR, tSaldoPol.Fields.Ucet.PropertyName, GetView(Of tUcetAnalytika)(DataSpolfunEcoSun.DajCriteriaAnalytUcet()), BindProperty(tSaldoPol.Fields.Ucet.PropertyName), {tUcetAnalytika.Fields.Ucet.PropertyName, tUcetAnalytika.Fields.Nazov.PropertyName}, EditSaldoKR, 0, -1, bLookUpEditBase.BindProperty)
+                        BindXpoLookupView(BLookUpEditUcetKR, NameOf(tSaldoPol.Ucet), GetView(Of tUcetAnalytika)(DataSpolfunEcoSun.DajCriteriaAnalytUcet()), BindProperty(NameOf(tSaldoPol.Ucet)), {NameOf(tUcetAnalytika.Ucet), NameOf(tUcetAnalytika.Nazov)}, EditSaldoKR, 0, -1, bLookUpEditBase.BindProperty)
                     End If
-                    BindXpoLookupView(BLookUpEditHSKR, tHS.Fields.Cislo.PropertyName, GetView(Of tHS)(), BindProperty(tSaldoPol.Fields.HS.PropertyName), {tHS.Fields.Cislo.PropertyName, tHS.Fields.Nazov.PropertyName}, EditSaldoKR, 0, -1, bLookUpEditBase.BindProperty)
-                    BindXpoTextEdit(BCalcEditKR, tSaldoPol.Fields.Uhrada.PropertyName, EditSaldoKR, EditSaldoKR, False)
+                    BindXpoLookupView(BLookUpEditHSKR, tHS.Fields.Cislo.PropertyName, GetView(Of tHS)(), BindProperty(NameOf(tSaldoPol.HS)), {tHS.Fields.Cislo.PropertyName, tHS.Fields.Nazov.PropertyName}, EditSaldoKR, 0, -1, bLookUpEditBase.BindProperty)
+                    BindXpoTextEdit(BCalcEditKR, NameOf(tSaldoPol.Uhrada), EditSaldoKR, EditSaldoKR, False)
                     BCalcEditKR.NastavZaokruhlenie(eZaokruhlenie.NaDveDesatinne, "")
                 End If
             End If
@@ -100,10 +100,10 @@ Partial Public Class EditSaldoUhrada
         ExtensionsControl.NastavCervenyErrorKruzokSBielymKrizikom_Zrus(BLookUpEditPokladna)
         ' A cash payment without a cash register gets a critical error unless validation is
         ' suppressed.
-        If (DataSpolFun.MaHodnotu(bIcbFormaUhrady.EditValue) AndAlso CInt(bIcbFormaUhrady.EditValue) = eFormaUhrady.Hotovostna) Then
+        If (DataSpolFun.MaHodnotu(bIcbFormaUhrady.EditValue) AndAlso CInt(bIcbFormaUhrady.EditValue) = eFormaUhrady.HOT) Then
             If Not DataSpolFun.MaHodnotu(BLookUpEditPokladna.EditValue) Then
                 If Not NerobValidaciu Then
-                    ExtensionsControl.NastavCervenyErrorKruzokSBielymKrizikom(BLookUpEditPokladna, String.Format("Pri forme úhrady ""{0}"" musí byť zvolená pokladňa v kolónke ""{1}""", EnumHelper.GetDescription(eFormaUhrady.Hotovostna), Me.layZapisatDoPokladne.Text), DXErrorProvider.ErrorType.Critical)
+                    ExtensionsControl.NastavCervenyErrorKruzokSBielymKrizikom(BLookUpEditPokladna, String.Format("Pri forme úhrady ""{0}"" musí byť zvolená pokladňa v kolónke ""{1}""", EnumHelper.GetDescription(eFormaUhrady.HOT), Me.layZapisatDoPokladne.Text), DXErrorProvider.ErrorType.Critical)
                 End If
             End If
         End If
@@ -127,7 +127,7 @@ Partial Public Class EditSaldoUhrada
                 BLookUpEditPokladna.Enabled = Not hodnotyZakazane
             Else
                 ' Outside JU, the cash register is enabled only for cash payments.
-                BLookUpEditPokladna.Enabled = CInt(bIcbFormaUhrady.EditValue) = eFormaUhrady.Hotovostna
+                BLookUpEditPokladna.Enabled = CInt(bIcbFormaUhrady.EditValue) = eFormaUhrady.HOT
             End If
 
             BDateEditDatum.Enabled = Not hodnotyZakazane
@@ -212,17 +212,17 @@ Partial Public Class EditSaldoUhrada
     ''' </summary>
     Private Function DajJuAgenduEnum(forma As eFormaUhrady) As eJUagenda
         Select Case forma
-            Case eFormaUhrady.Dobierka
+            Case eFormaUhrady.DOB
                 Return eJUagenda.FakturyPrijate
-            Case eFormaUhrady.Hotovostna
-                Return eJUagenda.PokladnicneDoklady
-            Case eFormaUhrady.Prevodom
+            Case eFormaUhrady.HOT
+                Return eJUagenda.Pokladna
+            Case eFormaUhrady.PP
                 Return eJUagenda.FakturyPrijate
             Case eFormaUhrady.Inkaso
                 Return eJUagenda.FakturyPrijate
-            Case eFormaUhrady.Zapocet
+            Case eFormaUhrady.ZAP
                 Return eJUagenda.FakturyPrijate
-            Case eFormaUhrady.ZapocetPreddavku
+            Case eFormaUhrady.ZauctPreddavku
                 Return eJUagenda.FakturyPrijate
         End Select
 
@@ -241,7 +241,7 @@ Partial Public Class EditSaldoUhrada
         ElseIf EditMod = EditMod.Edit And dwn.UhradaZvonku Then
             bIcbFormaUhrady.Enabled = False
             result = True
-        ElseIf DataSpolFun.MaHodnotu(bIcbFormaUhrady.EditValue) AndAlso (CInt(bIcbFormaUhrady.EditValue) = eFormaUhrady.Hotovostna And DataSpolFun.MaHodnotu(BLookUpEditPokladna.EditValue)) Then
+        ElseIf DataSpolFun.MaHodnotu(bIcbFormaUhrady.EditValue) AndAlso (CInt(bIcbFormaUhrady.EditValue) = eFormaUhrady.HOT And DataSpolFun.MaHodnotu(BLookUpEditPokladna.EditValue)) Then
             result = True
         End If
 
@@ -262,7 +262,7 @@ Partial Public Class EditSaldoUhrada
         Dim polozka As tSaldoPol = dwn
         ' Only for a payment that is not itself an advance, has a nonzero amount for an advance,
         ' and is not marked to skip the offer.
-        If polozka IsNot Nothing AndAlso polozka.Saldo IsNot Nothing AndAlso polozka.Typ = eSaldoPolTyp.Uhrad AndAlso polozka.SumaPrePreddavok <> 0 AndAlso polozka.Preddavok = False Then
+        If polozka IsNot Nothing AndAlso polozka.Saldo IsNot Nothing AndAlso polozka.Typ = eSaldoPolTyp.Úhrada AndAlso polozka.SumaPrePreddavok <> 0 AndAlso polozka.Preddavok = False Then
             If polozka.NeponukatDoPreddavku Then
                 Return
             End If
@@ -271,10 +271,10 @@ Partial Public Class EditSaldoUhrada
             ' A receivable gets an issued advance invoice and a payable a received one. Any other
             ' type gets nothing.
             Select Case polozka.Saldo.Typ
-                Case eTypNorritec.Pohladavka
+                Case eTypNorritec.Pohľadávky
                     typ = eTpoh.FaktPreddavkoveVystavene
                     doklad = "vystavenú"
-                Case eTypNorritec.Zavazok
+                Case eTypNorritec.Záväzky
                     typ = eTpoh.FaktPreddavkovePrijate
                     doklad = "došlú"
                 Case Else
@@ -480,7 +480,7 @@ Partial Public Class EditSaldoUhrada
                     dwn.RokZdroja = EditUnitOfWork.AplikaciaData.ROT.AppRok.Rok
                     dwn.Tabulka = PenaznyDennikPol.GetType.ToString
                     dwn.OidPenaznyDennikPol = PenaznyDennikPol.Oid
-                    dwn.Typ = eSaldoPolTyp.Uhrad
+                    dwn.Typ = eSaldoPolTyp.Úhrada
                     ' Link both ways so the cash book item and the payment refer to each other.
                     PenaznyDennikPol.Uhrada = dwn
                     PenaznyDennikPol.Saldo = dwn.Saldo

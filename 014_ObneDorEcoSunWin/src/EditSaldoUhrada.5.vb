@@ -90,7 +90,7 @@ Partial Public Class EditSaldoUhrada
                 dwn.OidZdroj = EditPD.EditObjectPol.Oid
                 dwn.RokZdroja = EditUnitOfWork.AplikaciaData.ROT.AppRok.Rok
                 dwn.Tabulka = EditPD.EditObjectPol.GetType.ToString
-                dwn.Typ = eSaldoPolTyp.Uhrada
+                dwn.Typ = eSaldoPolTyp.Úhrada
                 ' The links go both ways: the payment points at the cash item and the cash item at
                 ' the payment and saldo.
                 EditPD.EditObjectPol.Uhrada = dwn
@@ -266,7 +266,7 @@ Partial Public Class EditSaldoUhrada
             ' than for a receivable: Vydaj pays a debt as an expense but a receivable as income.
             If EditSaldo.Rozdiel < 0 Then
                 'Uhrada dlžoby
-                If EditSaldo.TypPlatby = eTypPlatbySaldo.Vydaj Then
+                If EditSaldo.TypPlatby = eTypPlatbySaldo.Výdaj Then
                     If EditPD.EditObjectPol.PokladnaDoklad.Pokladna.Devizova = True Then
                         EditPD.EditObjectPol.VydajCM = dwn.CmUhrada
                     End If
@@ -279,7 +279,7 @@ Partial Public Class EditSaldoUhrada
                 End If
             Else
                 'uhrada pohladavky
-                If EditSaldo.TypPlatby = eTypPlatbySaldo.Vydaj Then
+                If EditSaldo.TypPlatby = eTypPlatbySaldo.Výdaj Then
                     If EditPD.EditObjectPol.PokladnaDoklad.Pokladna.Devizova Then
                         EditPD.EditObjectPol.PrijemCM = dwn.CmUhrada
                     End If
@@ -386,7 +386,7 @@ Partial Public Class EditSaldoUhrada
 
         Dim typ As eFormaUhrady = CInt(e.NewValue)
 
-        If typ = eFormaUhrady.Karta Then
+        If typ = eFormaUhrady.PlatobnaKarta Then
             ' Only a warning; the card payment is still accepted.
             If ADE.Licencie.AppSHOP AndAlso
                Not ADE.Nastavenia.PocitacShop.FiscalTyp = FiscalEcoSun.eTypFiscal.Ziadny AndAlso
@@ -416,7 +416,7 @@ Partial Public Class EditSaldoUhrada
         ' PU or JU modules this needs a chosen cash desk; without them it always does.
         If AplikaciaData.SpolocneAppData.Moduly.Shop Then
             'máme SHOP-a
-            If formaUhr = eFormaUhrady.Karta Then
+            If formaUhr = eFormaUhrady.PlatobnaKarta Then
 
                 If EditSaldo.Agenda = eSaldoAgenda.Pohladavky Or EditSaldo.Agenda = eSaldoAgenda.Zavazky Then
 

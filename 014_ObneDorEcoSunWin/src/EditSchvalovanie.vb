@@ -98,7 +98,7 @@ Public Class EditSchvalovanie
             End If
         End If
         ' A rejection needs a reason in the text field. Other states accept empty text.
-        If Me.StavSchvalovania = EnumStavSchvalovania.Odmietnute Then
+        If Me.StavSchvalovania = EnumStavSchvalovania.Odmietnuté Then
             If Not DataSpolFun.MaHodnotu(BMemoEditText.EditValue) Then
                 Info.Vystraha(My.Resources.Pro_EditSchvalovanie_MusiteDoPolickaTextZadatDovodOdmietnutia)
                 Return False
@@ -114,8 +114,8 @@ Public Class EditSchvalovanie
         ' though no task was made here.
         Me.DialogResult = DialogResult.OK
 
-        If StavSchvalovania = EnumStavSchvalovania.Schvalene Or StavSchvalovania = EnumStavSchvalovania.Odmietnute Then
-            If StavSchvalovania = EnumStavSchvalovania.Schvalene Then
+        If StavSchvalovania = EnumStavSchvalovania.Schválené Or StavSchvalovania = EnumStavSchvalovania.Odmietnuté Then
+            If StavSchvalovania = EnumStavSchvalovania.Schválené Then
                 ' Only in CC mode does approving create the next task from the case template.
                 If CType(ParentObject.oAplikaciaData, AplikaciaDataEcosun).SpolocneAppData.CC Then
                     ' The flag keeps a second OK click on the same dialog from creating a second
@@ -432,7 +432,7 @@ Public Class EditSchvalovanie
         LayoutControlItemTyp.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 
         If CType(AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.SG AndAlso Not Me.hromadneSchvalovanie Then
-            If StavSchvalovania <> EnumStavSchvalovania.PoziadavkaNaSchvalenie_ZmenaVlaStaveky AndAlso StavSchvalovania <> EnumStavSchvalovania.PresunutaPoziadavkaNaSchvalenie_FinalneSchvalovanie AndAlso StavSchvalovania <> EnumStavSchvalovania.Odmietnute Then
+            If StavSchvalovania <> EnumStavSchvalovania.PoziadavkaNaSchvalenie_ZmenaVlaStaveky AndAlso StavSchvalovania <> EnumStavSchvalovania.PresunutaPoziadavkaNaSchvalenie_FinalneSchvalovanie AndAlso StavSchvalovania <> EnumStavSchvalovania.Odmietnuté Then
                 If Not KontrolyPredSchvalenim() Then
                     Me.Close()
                     Exit Sub
@@ -443,7 +443,7 @@ Public Class EditSchvalovanie
         ' The order check is skipped in bulk mode. It applies to approving, forwarding and
         ' rejecting.
         If Not Me.hromadneSchvalovanie Then
-            If StavSchvalovania = EnumStavSchvalovania.Schvalene Or StavSchvalovania = EnumStavSchvalovania.PosunutaPoziadavkaNaSchvalenie_FinalneSchvalovanie Or StavSchvalovania = EnumStavSchvalovania.Odmietnute Then
+            If StavSchvalovania = EnumStavSchvalovania.Schválené Or StavSchvalovania = EnumStavSchvalovania.PosunutaPoziadavkaNaSchvalenie_FinalneSchvalovanie Or StavSchvalovania = EnumStavSchvalovania.Odmietnuté Then
                 If Not KontrolaPoradiaPredSchvalenim() Then
                     Me.Close()
                     Exit Sub

@@ -46,7 +46,7 @@ Public Class EditSkupinaUTZ
                 LayoutControlItem4.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                 LayoutControlItem5.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             Else
-                If CType(EditObject, tSkupinaUtz).DruhUtz <> EnumDruhUTZ.TlakoveZariadenie Then
+                If CType(EditObject, tSkupinaUtz).DruhUtz <> EnumDruhUTZ.Tlakové Then
                     ' The pressure subtype is disabled as well as hidden, so no value can be
                     ' entered for a group of another kind.
                     BImageComboBoxEditDruhTlakovehoZariadenia.Enabled = False
@@ -54,7 +54,7 @@ Public Class EditSkupinaUTZ
                 Else
                     LayoutControlItem4.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                 End If
-                If CType(EditObject, tSkupinaUtz).DruhUtz <> EnumDruhUTZ.ZdvihacieZariadenie Then
+                If CType(EditObject, tSkupinaUtz).DruhUtz <> EnumDruhUTZ.Zdvíhacie Then
                     BImageComboBoxEditDruhZdvihaciehoZariadenia.Enabled = False
                     LayoutControlItem5.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                 Else

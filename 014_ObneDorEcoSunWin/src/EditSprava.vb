@@ -338,7 +338,7 @@ Public Class EditSprava
 
     Private Sub BLinkLabelUloha_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles BLinkLabelUloha.LinkClicked
         ' The task always opens read-only.
-        bMDIMain.SpustEditOknoEditObj(EditObject.Uloha, CType(AplikaciaWin, AplikaciaWinEcoSun).DajEditUlohaTyp, AplikaciaWin, oPomocnyObjekt, EditMod.citanie, Nothing)
+        AplikaciaWin.MainForm.SpustEditOknoEditObj(EditObject.Uloha, CType(AplikaciaWin, AplikaciaWinEcoSun).DajEditUlohaTyp, AplikaciaWin, oPomocnyObjekt, EditMod.citanie, Nothing)
 
     End Sub
 
@@ -349,9 +349,9 @@ Public Class EditSprava
 
         If CType(Me.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.NovyVzhladPripadyFormulare Then
             EditPripadType = SpolFunES.DajPripadEditFormType(lPripad.Typ)
-            bMDIMain.SpustEditOknoEditObj(lPripad, EditPripadType, AplikaciaWin, oPomocnyObjekt, EditMod.citanie, Nothing)
+            AplikaciaWin.MainForm.SpustEditOknoEditObj(lPripad, EditPripadType, AplikaciaWin, oPomocnyObjekt, EditMod.citanie, Nothing)
         Else
-            bMDIMain.SpustEditOknoEditObj(lPripad, EditPripadType, AplikaciaWin, oPomocnyObjekt, EditMod.citanie, Nothing)
+            AplikaciaWin.MainForm.SpustEditOknoEditObj(lPripad, EditPripadType, AplikaciaWin, oPomocnyObjekt, EditMod.citanie, Nothing)
         End If
 
     End Sub

@@ -40,11 +40,11 @@ Public Class EditSuvisiacaOrganizaciaOstatne : Inherits Fw.Win._frmEditDetail
                 Me.Text = CType(CType(ParentPanel, uPanelGridKlienti).TypZobrazenia, Data.tSuvisiacaOrganizacia.eTypSuvisiacejOrganizacie).ToString
 
                 BGridLookUpEditXnoKontaktOsoba.jeViditelny = AplikaciaData.DajViditelnost(Data.Konstanty.Modul_CrmModulyOsoby)
-                BindXpoGridLookup(BGridLookUpEditXnoKontaktOsoba, tOsoba.FieldsZoznamOsoba.CeleMeno.PropertyName, New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOsoba)), tSuvisiacaOrganizacia.Fields.KontaktOsoba.PropertyName & "!", New String() {tOsoba.Fields.Titul.Titul.PropertyName, tOsoba.Fields.Meno.PropertyName, tOsoba.Fields.Priezvisko.PropertyName, tOsoba.Fields.Funkcia.PropertyName})
+                BindXpoGridLookup(BGridLookUpEditXnoKontaktOsoba, tOsoba.FieldsZoznamOsoba.CeleMeno.PropertyName, New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOsoba)), NameOf(tSuvisiacaOrganizacia.KontaktOsoba) & "!", New String() {tOsoba.Fields.Titul.Titul.PropertyName, tOsoba.Fields.Meno.PropertyName, tOsoba.Fields.Priezvisko.PropertyName, tOsoba.Fields.Funkcia.PropertyName})
                 LayoutControlItem8.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
-                BindXpoLookup(BLookUpEditXpcStupen, tStupenPravo.Fields.Nazov.PropertyName, New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(tStupenPravo)), tSuvisiacaOrganizacia.Fields.Stupen.PropertyName & "!", New String() {tStupenPravo.Fields.Nazov.PropertyName})
-                BindXpoTextEdit(BTextEditCisloKonania, tSuvisiacaOrganizacia.Fields.Cislo.PropertyName)
+                BindXpoLookup(BLookUpEditXpcStupen, NameOf(tStupenPravo.Nazov), New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(tStupenPravo)), NameOf(tSuvisiacaOrganizacia.Stupen) & "!", New String() {NameOf(tStupenPravo.Nazov)})
+                BindXpoTextEdit(BTextEditCisloKonania, NameOf(tSuvisiacaOrganizacia.Cislo))
 
                 LayoutControlItem6.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                 LayoutControlItem7.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
@@ -55,7 +55,7 @@ Public Class EditSuvisiacaOrganizaciaOstatne : Inherits Fw.Win._frmEditDetail
         BindXpoGridLookup(BGridLookUpEditXnoPartner, tOrganizacia.Fields.Nazov.PropertyName, New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOrganizacia)), tSuvisiacaOrganizacia.Fields.Organizacia.PropertyName & "!", New String() {tOrganizacia.Fields.IdOrganizacie.PropertyName, tOrganizacia.Fields.Nazov.PropertyName})
         ' This lookup is bound only for Pravnik or Bukna users, and the Load handler shows its row
         ' under the same condition. Keep the two conditions the same.
-        If CType(AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.Pravnik Or CType(AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.Bukna Then BindXpoGridLookup(BGridLookUpEditXnoZastupcaSubj, tOrganizacia.Fields.Nazov.PropertyName, New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOrganizacia)), tSuvisiacaOrganizacia.Fields.ZastupOrganizacia.PropertyName & "!", New String() {tOrganizacia.Fields.IdOrganizacie.PropertyName, tOrganizacia.Fields.Nazov.PropertyName})
+        If CType(AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.Pravnik Or CType(AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.Bukna Then BindXpoGridLookup(BGridLookUpEditXnoZastupcaSubj, tOrganizacia.Fields.Nazov.PropertyName, New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOrganizacia)), NameOf(tSuvisiacaOrganizacia.ZastupOrganizacia) & "!", New String() {tOrganizacia.Fields.IdOrganizacie.PropertyName, tOrganizacia.Fields.Nazov.PropertyName})
 
         ' The link handler reads lEditObject, so it must be set before the form is shown.
         lEditObject = EditObject
@@ -71,7 +71,7 @@ Public Class EditSuvisiacaOrganizaciaOstatne : Inherits Fw.Win._frmEditDetail
     Private Sub BLinkLabelPripad_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles BLinkLabelPripad.LinkClicked
         ' Without a case the link does nothing. The label text is also set only when a case
         ' exists.
-        If Not lEditObject.Projekt Is Nothing Then MDIMain.SpustEditOknoEditObj(lEditObject.Projekt, GetType(EditProjekt), AplikaciaWin, oPomocnyObjekt, EditMod.Edit)
+        If Not lEditObject.Projekt Is Nothing Then AplikaciaWin.MainForm.SpustEditOknoEditObj(lEditObject.Projekt, GetType(EditProjekt), AplikaciaWin, oPomocnyObjekt, EditMod.Edit, Nothing)
     End Sub
 
     Private Sub EditSuvisiacaOrganizacia3_Load(sender As Object, e As EventArgs) Handles MyBase.Load

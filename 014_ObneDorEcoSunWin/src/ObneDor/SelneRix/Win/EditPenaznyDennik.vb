@@ -316,7 +316,7 @@ Partial Public Class EditPenaznyDennik
             Try
                 ' Lines that could not be paired come back as text and are listed to the user. The
                 ' callback gets each line and its index to report progress.
-                nespovarovanePolozky = ZapisSaldoHelper.ParujPolozkyJU(EditObjectDoklad.Polozky.Cast(Of tPenaznyDennik), AplikaciaWin, eSaldoParovanieZhoda.Ziadna, Sub(pol, i)
+                nespovarovanePolozky = ZapisSaldoHelper.ParujPolozkyJU(EditObjectDoklad.Polozky.Cast(Of tPenaznyDennik), AplikaciaWin, eSaldoParovanieZhoda.Žiadna, Sub(pol, i)
                                                                                                                                                                      AplikaciaWin.AktualizujProgress($"Položka {i}/{EditObjectDoklad.Polozky.Count}, VS {pol.VS}", String.Empty, String.Empty, i, False, False)
                                                                                                                                                                  End Sub)
             Finally

@@ -165,13 +165,13 @@ Public Class EditPokladnicnyDokladBase
         EditObjectDoklad.FuncAktualizujUI = AddressOf NastavPrvky
 
         Dim sort As New SortingCollection
-        sort.Add(New SortProperty(tPokladnicnyDokladPol.Fields.Polozka.PropertyName, DevExpress.Xpo.DB.SortingDirection.Ascending))
+        sort.Add(New SortProperty(NameOf(tPokladnicnyDokladPol.Polozka), DevExpress.Xpo.DB.SortingDirection.Ascending))
         ' Items are ordered by Polozka, so positions such as Position - 1 and the "(n/m)" caption
         ' refer to this sorted order.
         EditObjectDoklad.Polozky.Sorting = sort
 
         'hlavicka
-        SpolFun.BindXpoTextEdit(pBDateEditDatum, tPokladnicnyDoklad.Fields.Datum.PropertyName, BindingColDoklad, EditObjectDoklad, False)
+        SpolFun.BindXpoTextEdit(pBDateEditDatum, NameOf(tPokladnicnyDoklad.Datum), BindingColDoklad, EditObjectDoklad, False)
 
         'Toto je potreba v pripade, ze uzivatel meni napriklad Datum, a potom hned to vyplni (Ulozit+Vytvorit s dalsim rokom)
         'Lebo vtedy sa zoznam na povodnom Datume nevykona a nezmeni edita hodnotu
@@ -179,58 +179,58 @@ Public Class EditPokladnicnyDokladBase
         Me.BindingContext(EditCollection).EndCurrentEdit()
 
         If Not CM Then  'Standardny doklad
-            SpolFun.BindXpoLookup(pBLookUpEditDphSadzba, tPokladnicnyDokladPol.Fields.Percento.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDphSadzba)), "DphSadzba!", {tDphSadzba.Fields.Percento.PropertyName, tDphSadzba.Fields.TypDph.PropertyName},
+            SpolFun.BindXpoLookup(pBLookUpEditDphSadzba, NameOf(tPokladnicnyDokladPol.Percento), New XPCollectionSun(EditUnitOfWork, GetType(tDphSadzba)), "DphSadzba!", {NameOf(tDphSadzba.Percento), tDphSadzba.Fields.TypDph.PropertyName},
                                   BindingColPol, 0)
 
-            pBLookUpEditDphSadzba.init(EditUnitOfWork, Nothing, pBDateEditDatum, BindingColPol, EditObjectPol, tPokladnicnyDokladPol.Fields.DphPlnenie.PropertyName,
-                                       tPokladnicnyDokladPol.Fields.Koeficient.PropertyName,
-                                       tPokladnicnyDokladPol.Fields.PomernyOdpocet.PropertyName,
-                                       tPokladnicnyDokladPol.Fields.PomernyOdpocetZaklad.PropertyName,
-                                       tPokladnicnyDokladPol.Fields.BezKrateniaZakladu.PropertyName)
+            pBLookUpEditDphSadzba.init(EditUnitOfWork, Nothing, pBDateEditDatum, BindingColPol, EditObjectPol, NameOf(tPokladnicnyDokladPol.DphPlnenie),
+                                       NameOf(tPokladnicnyDokladPol.Koeficient),
+                                       NameOf(tPokladnicnyDokladPol.PomernyOdpocet),
+                                       NameOf(tPokladnicnyDokladPol.PomernyOdpocetZaklad),
+                                       NameOf(tPokladnicnyDokladPol.BezKrateniaZakladu))
 
-            SpolFun.BindXpoLookupView(pBLookUpEditDphPlnenie, tDphPlnenie.Fields.Kod.PropertyName, GetView(Of tDphPlnenie)(Nothing, Nothing), BindProperty(tPokladnicnyDokladPol.Fields.DphPlnenie.PropertyName),
-                                     {tDphPlnenie.Fields.Kod.PropertyName, tDphPlnenie.Fields.Popis.PropertyName},
+            SpolFun.BindXpoLookupView(pBLookUpEditDphPlnenie, NameOf(tDphPlnenie.Kod), GetView(Of tDphPlnenie)(Nothing, Nothing), BindProperty(NameOf(tPokladnicnyDokladPol.DphPlnenie)),
+                                     {NameOf(tDphPlnenie.Kod), NameOf(tDphPlnenie.Popis)},
                BindingColPol, 0, -1, "EditValueObject")
 
-            SpolFun.BindXpoLookupView(pBLookUpEditUcetDPH, tUcetAnalytika.Fields.Ucet.PropertyName, GetView(Of tUcetAnalytika)(DataSpolfunSelneRix.DajCriteriaAnalytUcet, Nothing), BindProperty(tPokladnicnyDokladPol.Fields.UcetDPH.PropertyName),
-                                     {tUcetAnalytika.Fields.Ucet.PropertyName, tUcetAnalytika.Fields.Nazov.PropertyName},
+            SpolFun.BindXpoLookupView(pBLookUpEditUcetDPH, NameOf(tUcetAnalytika.Ucet), GetView(Of tUcetAnalytika)(DataSpolfunSelneRix.DajCriteriaAnalytUcet, Nothing), BindProperty(NameOf(tPokladnicnyDokladPol.UcetDPH)),
+                                     {NameOf(tUcetAnalytika.Ucet), NameOf(tUcetAnalytika.Nazov)},
                                      BindingColPol, 0, -1, "EditValueObject")
 
-            SpolFun.BindXpoTextEdit(pBCalcEditPrijemZaklad, tPokladnicnyDokladPol.Fields.PrijemZaklad.PropertyName, BindingColPol, EditObjectPol, False)
+            SpolFun.BindXpoTextEdit(pBCalcEditPrijemZaklad, NameOf(tPokladnicnyDokladPol.PrijemZaklad), BindingColPol, EditObjectPol, False)
             pBCalcEditPrijemZaklad.NastavZaokruhlenie(eZaokruhlenie.NaCenty, "")
 
-            SpolFun.BindXpoTextEdit(pBCalcEditPrijemDPH, tPokladnicnyDokladPol.Fields.PrijemDPH.PropertyName, BindingColPol, EditObjectPol, False)
+            SpolFun.BindXpoTextEdit(pBCalcEditPrijemDPH, NameOf(tPokladnicnyDokladPol.PrijemDPH), BindingColPol, EditObjectPol, False)
             pBCalcEditPrijemDPH.NastavZaokruhlenie(eZaokruhlenie.NaCenty, "")
 
-            SpolFun.BindXpoTextEdit(pBCalcEditVydajZaklad, tPokladnicnyDokladPol.Fields.VydajZaklad.PropertyName, BindingColPol, EditObjectPol, False)
+            SpolFun.BindXpoTextEdit(pBCalcEditVydajZaklad, NameOf(tPokladnicnyDokladPol.VydajZaklad), BindingColPol, EditObjectPol, False)
             pBCalcEditVydajZaklad.NastavZaokruhlenie(eZaokruhlenie.NaCenty, "")
 
-            SpolFun.BindXpoTextEdit(pBCalcEditVydajDPH, tPokladnicnyDokladPol.Fields.VydajDPH.PropertyName, BindingColPol, EditObjectPol, False)
+            SpolFun.BindXpoTextEdit(pBCalcEditVydajDPH, NameOf(tPokladnicnyDokladPol.VydajDPH), BindingColPol, EditObjectPol, False)
             pBCalcEditVydajDPH.NastavZaokruhlenie(eZaokruhlenie.NaCenty, "")
 
-            SpolFun.BindXpoTextEdit(pBCalcEditPrijemDoklad, tPokladnicnyDoklad.Fields.Prijem.PropertyName, BindingColDoklad, EditObjectDoklad, False)
+            SpolFun.BindXpoTextEdit(pBCalcEditPrijemDoklad, NameOf(tPokladnicnyDoklad.Prijem), BindingColDoklad, EditObjectDoklad, False)
             pBCalcEditPrijemDoklad.NastavZaokruhlenie(eZaokruhlenie.NaCenty, "")
 
-            SpolFun.BindXpoTextEdit(pBCalcEditVydajDoklad, tPokladnicnyDoklad.Fields.Vydaj.PropertyName, BindingColDoklad, EditObjectDoklad, False)
+            SpolFun.BindXpoTextEdit(pBCalcEditVydajDoklad, NameOf(tPokladnicnyDoklad.Vydaj), BindingColDoklad, EditObjectDoklad, False)
             pBCalcEditVydajDoklad.NastavZaokruhlenie(eZaokruhlenie.NaCenty, "")
         Else 'CM
             SpolFun.BindXpoLookupView(pBLookUpEditMena, "KodMeny", GetView(Of tMena)(Nothing, Nothing), "Mena!", {"KodMeny", "Nazov"}, BindingColDoklad, 0, -1, "EditValueObject")
 
-            SpolFun.BindXpoTextEdit(pButtonEditKurz, NameOf(tPokladnicnyDoklad.Fields.Kurz), BindingColDoklad, EditObjectDoklad, False)
+            SpolFun.BindXpoTextEdit(pButtonEditKurz, NameOf(tPokladnicnyDoklad.Kurz), BindingColDoklad, EditObjectDoklad, False)
 
             'FuncNastavPrvky slui na to aby sa zavolal po zmene kruzu, nema tam ziadny vplyv, iba je tam povinny
             pButtonEditKurz.Init(pBLookUpEditMena, Nothing, Nothing, pBDateEditDatum, AddressOf NastavPrvky, Nothing, Nothing)
 
-            SpolFun.BindXpoTextEdit(pBCalcEditPrijemCM, tPokladnicnyDokladPol.Fields.PrijemCM.PropertyName, BindingColPol, EditObjectPol, False)
+            SpolFun.BindXpoTextEdit(pBCalcEditPrijemCM, NameOf(tPokladnicnyDokladPol.PrijemCM), BindingColPol, EditObjectPol, False)
             pBCalcEditPrijemCM.NastavZaokruhlenie(eZaokruhlenie.NaCenty, "")
 
-            SpolFun.BindXpoTextEdit(pBCalcEditVydajCM, tPokladnicnyDokladPol.Fields.VydajCM.PropertyName, BindingColPol, EditObjectPol, False)
+            SpolFun.BindXpoTextEdit(pBCalcEditVydajCM, NameOf(tPokladnicnyDokladPol.VydajCM), BindingColPol, EditObjectPol, False)
             pBCalcEditVydajCM.NastavZaokruhlenie(eZaokruhlenie.NaCenty, "")
 
-            SpolFun.BindXpoTextEdit(pBCalcEditPrijemDokladCM, tPokladnicnyDoklad.Fields.PrijemCM.PropertyName, BindingColDoklad, EditObjectDoklad, False)
+            SpolFun.BindXpoTextEdit(pBCalcEditPrijemDokladCM, NameOf(tPokladnicnyDoklad.PrijemCM), BindingColDoklad, EditObjectDoklad, False)
             pBCalcEditPrijemDokladCM.NastavZaokruhlenie(eZaokruhlenie.NaCenty, "")
 
-            SpolFun.BindXpoTextEdit(pBCalcEditVydajDokladCM, tPokladnicnyDoklad.Fields.VydajCM.PropertyName, BindingColDoklad, EditObjectDoklad, False)
+            SpolFun.BindXpoTextEdit(pBCalcEditVydajDokladCM, NameOf(tPokladnicnyDoklad.VydajCM), BindingColDoklad, EditObjectDoklad, False)
             pBCalcEditVydajDokladCM.NastavZaokruhlenie(eZaokruhlenie.NaCenty, "")
 
             ' In the currency variant the domestic amounts are read-only and only the foreign
@@ -239,53 +239,53 @@ Public Class EditPokladnicnyDokladBase
             pBCalcEditVydaj.SetReadOnly()
         End If
 
-        SpolFun.BindXpoLookupView(pBLookUpEditXpcDruh, tDruhUctDokladu.Fields.Druh.PropertyName, GetView(Of tDruhUctDokladu)(Nothing, Nothing), BindProperty(tPokladnicnyDoklad.Fields.DruhDokladu.PropertyName),
+        SpolFun.BindXpoLookupView(pBLookUpEditXpcDruh, tDruhUctDokladu.Fields.Druh.PropertyName, GetView(Of tDruhUctDokladu)(Nothing, Nothing), BindProperty(NameOf(tPokladnicnyDoklad.DruhDokladu)),
              {tDruhUctDokladu.Fields.Druh.PropertyName, tDruhUctDokladu.Fields.Nazov.PropertyName}, BindingColDoklad, 0, -1, "EditValueObject")
 
-        SpolFun.BindXpoTextEdit(pBCalcEditCislo, tPokladnicnyDoklad.Fields.CisloDokladu.PropertyName, BindingColDoklad, EditObjectDoklad, False)
+        SpolFun.BindXpoTextEdit(pBCalcEditCislo, NameOf(tPokladnicnyDoklad.CisloDokladu), BindingColDoklad, EditObjectDoklad, False)
         pBCalcEditCislo.SetFormatInteger()
 
         'polozky
-        SpolFun.BindXpoTextEdit(pBCalcEditPrijem, tPokladnicnyDokladPol.Fields.Prijem.PropertyName, BindingColPol, EditObjectPol, False)
+        SpolFun.BindXpoTextEdit(pBCalcEditPrijem, NameOf(tPokladnicnyDokladPol.Prijem), BindingColPol, EditObjectPol, False)
         pBCalcEditPrijem.NastavZaokruhlenie(eZaokruhlenie.NaCenty, "")
 
-        SpolFun.BindXpoTextEdit(pBCalcEditVydaj, tPokladnicnyDokladPol.Fields.Vydaj.PropertyName, BindingColPol, EditObjectPol, False)
+        SpolFun.BindXpoTextEdit(pBCalcEditVydaj, NameOf(tPokladnicnyDokladPol.Vydaj), BindingColPol, EditObjectPol, False)
         pBCalcEditVydaj.NastavZaokruhlenie(eZaokruhlenie.NaCenty, "")
 
-        SpolFun.BindSearchLookUpEditLinq(pBSearchLookUpOrg, tOrganizacia.Fields.Nazov.PropertyName, GetQuery(Of tOrganizacia)(), BindProperty(tPokladnicnyDokladPol.Fields.Organizacia.PropertyName), SpolFunES.GetStlpceOrganizacia(AplikaciaData), BindingColPol, 0, 750)
+        SpolFun.BindSearchLookUpEditLinq(pBSearchLookUpOrg, tOrganizacia.Fields.Nazov.PropertyName, GetQuery(Of tOrganizacia)(), BindProperty(NameOf(tPokladnicnyDokladPol.Organizacia)), SpolFunES.GetStlpceOrganizacia(AplikaciaData), BindingColPol, 0, 750)
 
-        SpolFun.BindXpoTextEdit(pBcalcEditPolozka, tPokladnicnyDokladPol.Fields.Polozka.PropertyName, BindingColPol, EditObjectPol, False)
+        SpolFun.BindXpoTextEdit(pBcalcEditPolozka, NameOf(tPokladnicnyDokladPol.Polozka), BindingColPol, EditObjectPol, False)
         pBcalcEditPolozka.SetFormatInteger()
 
 
         ' Only posting templates of the receipt or issue module are offered.
-        SpolFun.BindXpoLookupView(pBLookUpEditPredkont, NameOf(tPredkontaciaPU.Fields.Kod), GetView(Of tPredkontaciaPU)(
-                                  CriteriaOperator.Parse($"{NameOf(tPredkontaciaPU.Fields.Modul)}=? or {NameOf(tPredkontaciaPU.Fields.Modul)}=?", eModulPredkontPu.Prijemka, eModulPredkontPu.Vydajka), Nothing), BindProperty(NameOf(tPokladnicnyDokladPol.Fields.PredkontaciaPU)),
-                                  {tPredkontaciaPU.Fields.Kod.PropertyName, tPredkontaciaPU.Fields.Nazov.PropertyName, tPredkontaciaPU.Fields.Ucet.PropertyName & "." & tUcetAnalytika.Fields.Ucet.PropertyName},
+        SpolFun.BindXpoLookupView(pBLookUpEditPredkont, NameOf(tPredkontaciaPU.Kod), GetView(Of tPredkontaciaPU)(
+                                  CriteriaOperator.Parse($"{NameOf(tPredkontaciaPU.Modul)}=? or {NameOf(tPredkontaciaPU.Modul)}=?", eModulPredkontPu.Prijemka, eModulPredkontPu.Vydajka), Nothing), BindProperty(NameOf(tPokladnicnyDokladPol.PredkontaciaPU)),
+                                  {NameOf(tPredkontaciaPU.Kod), NameOf(tPredkontaciaPU.Nazov), NameOf(tPredkontaciaPU.Ucet) & "." & NameOf(tUcetAnalytika.Ucet)},
                                   BindingColPol, 0, -1, "EditValueObject")
 
 
-        SpolFun.BindXpoLookupView(pBLookUpEditXpcProtiUcet, tUcetAnalytika.Fields.Ucet.PropertyName, GetView(Of tUcetAnalytika)(DataSpolfunSelneRix.DajCriteriaAnalytUcet, Nothing), BindProperty(tPokladnicnyDokladPol.Fields.Ucet.PropertyName),
-                                  {tUcetAnalytika.Fields.Ucet.PropertyName, tUcetAnalytika.Fields.Nazov.PropertyName},
+        SpolFun.BindXpoLookupView(pBLookUpEditXpcProtiUcet, NameOf(tUcetAnalytika.Ucet), GetView(Of tUcetAnalytika)(DataSpolfunSelneRix.DajCriteriaAnalytUcet, Nothing), BindProperty(NameOf(tPokladnicnyDokladPol.Ucet)),
+                                  {NameOf(tUcetAnalytika.Ucet), NameOf(tUcetAnalytika.Nazov)},
                                   BindingColPol, 0, -1, "EditValueObject")
 
 
-        SpolFun.BindXpoLookupView(pBLookUpEditXpcHS, tHS.Fields.Cislo.PropertyName, GetView(Of tHS)(Nothing, Nothing), BindProperty(tPokladnicnyDokladPol.Fields.HS.PropertyName),
+        SpolFun.BindXpoLookupView(pBLookUpEditXpcHS, tHS.Fields.Cislo.PropertyName, GetView(Of tHS)(Nothing, Nothing), BindProperty(NameOf(tPokladnicnyDokladPol.HS)),
                                   {tHS.Fields.Cislo.PropertyName, tHS.Fields.Nazov.PropertyName},
                                   BindingColPol, 0, -1, "EditValueObject")
 
         Dim zakazkyXpo = DataSpolfunSelneRix.GetZakazkyWhere(GetQuery(Of tPripad)())
 
-        SpolFun.BindSearchLookUpEditLinq(pBLookUpEditXpcZakazka, SpolFunES.GetDisplayMemberPripad(AplikaciaData), zakazkyXpo, BindProperty(tPokladnicnyDokladPol.Fields.Zakazka.PropertyName), SpolFunES.GetStlpcePripad(AplikaciaData), BindingColPol, 0, 750)
+        SpolFun.BindSearchLookUpEditLinq(pBLookUpEditXpcZakazka, SpolFunES.GetDisplayMemberPripad(AplikaciaData), zakazkyXpo, BindProperty(NameOf(tPokladnicnyDokladPol.Zakazka)), SpolFunES.GetStlpcePripad(AplikaciaData), BindingColPol, 0, 750)
         pBLookUpEditXpcZakazka.VypniEditTlacitka = True
 
-        SpolFun.BindXpoTextEdit(pBTextEditPoznamka, tPokladnicnyDokladPol.Fields.Poznamka.PropertyName, BindingColPol, EditObjectPol, False)
-        pBTextEditPoznamka.SetParams(GetType(tKartaNeskladova), tKartaNeskladova.Fields.Katalog.PropertyName & "." & tKatalogBase.Fields.Nazov.PropertyName, Nothing)
+        SpolFun.BindXpoTextEdit(pBTextEditPoznamka, NameOf(tPokladnicnyDokladPol.Poznamka), BindingColPol, EditObjectPol, False)
+        pBTextEditPoznamka.SetParams(GetType(tKartaNeskladova), NameOf(tKartaNeskladova.Katalog) & "." & tKatalogBase.Fields.Nazov.PropertyName, Nothing)
 
-        SpolFun.BindXpoTextEdit(pBTextEditKomu, NameOf(tPokladnicnyDokladPol.Fields.Komu), BindingColPol, EditObjectPol, False)
+        SpolFun.BindXpoTextEdit(pBTextEditKomu, NameOf(tPokladnicnyDokladPol.Komu), BindingColPol, EditObjectPol, False)
         pBTextEditKomu.Properties.Buttons(0).ToolTip = "Výber z osôb vybranej organizácie"
 
-        SpolFun.BindXpoTextEdit(pBTextEditVS, tPokladnicnyDokladPol.Fields.VS.PropertyName, BindingColPol, EditObjectPol, False)
+        SpolFun.BindXpoTextEdit(pBTextEditVS, NameOf(tPokladnicnyDokladPol.VS), BindingColPol, EditObjectPol, False)
 
         pUcPolozkyTlacitka1.Init(Me, EditObjectDoklad.Polozky, EditObjectPol, Nothing, True)
         ' After a new item is added, the fields are set up and focus is placed again.
@@ -366,9 +366,9 @@ Public Class EditPokladnicnyDokladBase
         Dim jePolozka = $"({EditObjectDoklad.Polozky.IndexOf(EditObjectPol) + 1}/{EditObjectDoklad.Polozky.Count})   Pokladňa: {EditObjectDoklad.Pokladna.CisloNazov}"
 
         If pgrpDoklad IsNot Nothing Then
-            If EditObjectDoklad.PV = ePoklPohyb.Prijem Then
+            If EditObjectDoklad.PV = ePoklPohyb.Príjem Then
                 pgrpDoklad.Text = $"Príjmový pokladničný doklad {jePolozka}"
-            ElseIf EditObjectDoklad.PV = ePoklPohyb.Vydaj Then
+            ElseIf EditObjectDoklad.PV = ePoklPohyb.Výdaj Then
                 pgrpDoklad.Text = $"Výdavkový pokladničný doklad {jePolozka}"
             Else
                 pgrpDoklad.Text = $"Pokladničný doklad {jePolozka}"
@@ -513,7 +513,7 @@ Public Class EditPokladnicnyDokladBase
             If Not CM Then
                 ActiveControl = pBDateEditDatum
             Else
-                If EditObjectDoklad.PV = ePoklPohyb.Vydaj Then
+                If EditObjectDoklad.PV = ePoklPohyb.Výdaj Then
                     ActiveControl = pBCalcEditVydajCM
                 Else
                     ActiveControl = pBCalcEditPrijemCM
@@ -673,7 +673,7 @@ Public Class EditPokladnicnyDokladBase
 
             ' Expenses take the card's non-stock account, receipts and undetermined vouchers its
             ' revenue account; the account is kept when the card has none.
-            If EditObjectDoklad.PV = ePoklPohyb.Vydaj Then
+            If EditObjectDoklad.PV = ePoklPohyb.Výdaj Then
                 ucet = EditUnitOfWork.GetObjectByOid(Of tKartaNeskladova)(pBTextEditPoznamka.Vyber).UcetNeskladovy
             Else
                 ucet = EditUnitOfWork.GetObjectByOid(Of tKartaNeskladova)(pBTextEditPoznamka.Vyber).UcetVynosovy
@@ -723,9 +723,9 @@ Public Class EditPokladnicnyDokladBase
             End If
         Else
             Select Case EditObjectPol.PokladnaDoklad.PV
-                Case ePoklPohyb.Prijem
+                Case ePoklPohyb.Príjem
                     pv = eDphPV.Prijem
-                Case ePoklPohyb.Vydaj
+                Case ePoklPohyb.Výdaj
                     pv = eDphPV.Vydaj
                 Case ePoklPohyb.Neurcene
                     pv = eDphPV.Neurcene
@@ -735,7 +735,7 @@ Public Class EditPokladnicnyDokladBase
                 If EditObjectPol.DphSadzba Is Nothing Then
                     ' A VAT payer without a rate gets the retail rate valid at the current time,
                     ' not at the voucher date.
-                    EditObjectPol.DphSadzba = EditObject.Uow.FindObject(Of tDphSadzba)(CriteriaOperator.Parse($"({tDphSadzba.Fields.TypDph.PropertyName} = ?) And ({NameOf(tDphSadzba.Fields.PlatnostOd)} <= ?) And ({NameOf(tDphSadzba.Fields.PlatnostDo)} >= ?)", eDphTyp.MaloobchodPF, Now, Now))
+                    EditObjectPol.DphSadzba = EditObject.Uow.FindObject(Of tDphSadzba)(CriteriaOperator.Parse($"({tDphSadzba.Fields.TypDph.PropertyName} = ?) And ({NameOf(tDphSadzba.PlatnostOd)} <= ?) And ({NameOf(tDphSadzba.PlatnostDo)} >= ?)", eDphTyp.MaloobchodPF, Now, Now))
                 End If
 
                 If pBLookUpEditDphPlnenie IsNot Nothing Then

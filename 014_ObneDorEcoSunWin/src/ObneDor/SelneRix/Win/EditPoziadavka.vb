@@ -145,18 +145,18 @@ Namespace Global.ObneDor.SelneRix.Win
 
 		Private Sub SetLayoutLabels(ByVal lTypHlasenie As eTypHlasenia)
 			Select Case lTypHlasenie
-				Case eTypHlasenia.Havaria
+				Case eTypHlasenia.Havária
 					BCheckEditDokoncene.Text = "Odstrániť haváriu"
 				Case eTypHlasenia.Porucha
 					BCheckEditDokoncene.Text = "Odstrániť poruchu"
-				Case eTypHlasenia.Poziadavka
+				Case eTypHlasenia.Požiadavka
 					BCheckEditDokoncene.Text = "Vysporiadať požiadavku"
 			End Select
 
 
 			If Porucha.Zariadenie IsNot Nothing Then
 				' Changing the type sets the equipment's fault flag at once, before any save.
-				Porucha.Zariadenie.VPoruche = (lTypHlasenie = eTypHlasenia.Havaria)
+				Porucha.Zariadenie.VPoruche = (lTypHlasenie = eTypHlasenia.Havária)
 			End If
 		End Sub
 
@@ -190,7 +190,7 @@ Namespace Global.ObneDor.SelneRix.Win
 				If EditMod = EditMod.Novy Then
 					Dim lEnabled = BDateEditTermin.Enabled
 					' A new emergency gets today's deadline, and the deadline cannot be edited.
-					If CInt(BImageComboBoxEditZadanie.EditValue) = eTypHlasenia.Havaria Then
+					If CInt(BImageComboBoxEditZadanie.EditValue) = eTypHlasenia.Havária Then
 						BDateEditTermin.EditValue = Today
 						BDateEditTermin.Enabled = False
 					Else

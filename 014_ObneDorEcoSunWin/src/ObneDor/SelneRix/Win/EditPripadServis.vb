@@ -272,7 +272,7 @@ Partial Public Class EditPripadServis
 
         ' The base permission setup runs only for cases of type Zakazka. Every other type skips it
         ' entirely. The cast throws if EditObject is not a tPripad.
-        If CType(EditObject, tPripad).Typ = eTypPripadu.Zakazka Then MyBase.NastavOpravneniaOpravaNovy()
+        If CType(EditObject, tPripad).Typ = eTypPripadu.Zákazka Then MyBase.NastavOpravneniaOpravaNovy()
 
     End Sub
 
