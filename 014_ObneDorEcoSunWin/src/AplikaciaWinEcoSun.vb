@@ -34,6 +34,12 @@ Public Class AplikaciaWinEcoSun
             Return DirectCast(AplikaciaData, AplikaciaDataEcosun)
         End Get
     End Property
+    ''' <summary>SelneRix spelling of AplikaciaDataEcoSun (the SelneRix files call it so).</summary>
+    Public ReadOnly Property AplikaciaDataSelneRix As AplikaciaDataEcosun
+        Get
+            Return AplikaciaDataEcoSun
+        End Get
+    End Property
 
 
     Public Overrides Function ZmenAplikaciuAkTreba(obdotyp As String) As String
@@ -213,7 +219,7 @@ Public Class AplikaciaWinEcoSun
         AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Fiscal(True)?.Dispose()
     End Sub
 
-    Public Overrides Sub InicializujData(coSpust As EcoSpustit, vymazkonstrain As Boolean, Optional AplikaciaDataRok As AplikaciaData = Nothing, Optional naplnenieCiselnikov As eNaplnenieCiselnikov = eNaplnenieCiselnikov.nedefinovane)
+    Public Overrides Sub InicializujData(coSpust As EcoSpustit, vymazkonstrain As Boolean, Optional AplikaciaDataRok As AplikaciaData = Nothing, Optional naplnenieCiselnikov As eNaplnenieCiselnikov = eNaplnenieCiselnikov.Ziadne)
         If AplikaciaDataRok Is Nothing Then AplikaciaDataRok = AplikaciaData
         Dim adata As AplikaciaDataEcosun = AplikaciaDataRok
         If adata.AktualneSDatoveProstredie.JeRemote AndAlso adata.AktualnaVerziaDat = 0 Then OverVerziuCentralyPredPrvymZapnutim(adata)

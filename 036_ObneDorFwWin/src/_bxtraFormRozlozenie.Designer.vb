@@ -172,7 +172,7 @@ Partial Class _bxtraFormRozlozenie
     Friend WithEvents BarButtonItemZavri As DevExpress.XtraBars.BarButtonItem
     Public WithEvents BarManagerEdit As bBarManager
     Friend WithEvents RepositoryItemGridLookUpEdit1View As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents BarEditItemPohlad As DevExpress.XtraBars.BarEditItem
+    Public WithEvents BarEditItemPohlad As DevExpress.XtraBars.BarEditItem
     Friend WithEvents RepositoryItemLookUpEditPrehlad As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
     Public WithEvents BarHlavny As DevExpress.XtraBars.Bar
     Friend WithEvents RepositoryItemTextEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit

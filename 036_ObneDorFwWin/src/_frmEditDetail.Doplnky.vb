@@ -47,9 +47,9 @@ Partial Public Class _frmEditDetail
     Protected Overridable Sub InitOprava(ByVal lEDP As EditDetailParametre)
         If lEDP.EditObject Is Nothing Then Return
         If lEDP.EditObject.Session Is _uow Then
-            _editObject = CType(lEDP.EditObject, XPObjectObneDor)
+            _objekt = CType(lEDP.EditObject, XPObjectObneDor)
         Else
-            _editObject = CType(_uow.GetObjectByKey(lEDP.EditObject.GetType(), lEDP.EditObject.Session.GetKeyValue(lEDP.EditObject)), XPObjectObneDor)
+            _objekt = CType(_uow.GetObjectByKey(lEDP.EditObject.GetType(), lEDP.EditObject.Session.GetKeyValue(lEDP.EditObject)), XPObjectObneDor)
         End If
     End Sub
 
@@ -59,12 +59,12 @@ Partial Public Class _frmEditDetail
     ''' <summary>Validates before a save: the edited record, and when Tabulky are given (unless ValidujLenKonkretnyZaznam)
     ''' also the other records of those classes that the form's unit of work is to store. False stops the save.</summary>
     Protected Overridable Function ValidaciaDat(Optional ByVal Tabulky As Type() = Nothing) As Boolean
-        If _editObject Is Nothing OrElse NerobValidaciu Then Return True
-        If Not ValidaciaEditObjektu(_editObject) Then Return False
+        If _objekt Is Nothing OrElse NerobValidaciu Then Return True
+        If Not ValidaciaEditObjektu(_objekt) Then Return False
         If Tabulky Is Nothing OrElse ValidujLenKonkretnyZaznam OrElse _uow Is Nothing Then Return True
         For Each o In _uow.GetObjectsToSave()
             Dim zaznam = TryCast(o, XPObjectObneDor)
-            If zaznam Is Nothing OrElse zaznam Is _editObject OrElse zaznam.IsDeleted Then Continue For
+            If zaznam Is Nothing OrElse zaznam Is _objekt OrElse zaznam.IsDeleted Then Continue For
             If Not Tabulky.Any(Function(t) t.IsInstanceOfType(zaznam)) Then Continue For
             If Not ValidaciaEditObjektu(zaznam) Then Return False
         Next
@@ -74,7 +74,7 @@ Partial Public Class _frmEditDetail
     ''' <summary>True when the edited record was changed after the form was shown (closing then offers to save).</summary>
     Public Overridable ReadOnly Property EditObjectMaZmenyPoShown As Boolean
         Get
-            Return If(_editObject?.MaZmenyPoShown, False)
+            Return If(_objekt?.MaZmenyPoShown, False)
         End Get
     End Property
 

@@ -20,10 +20,14 @@ Partial Public Class _frmEditDetail
     End Property
 
     ''' <summary>True when the form stores its unit of work itself (False: the caller commits).</summary>
-    Public ReadOnly Property Commit As Boolean
+    Public Property Commit As Boolean
         Get
             Return EDP Is Nothing OrElse EDP.Commit
         End Get
+        Set(value As Boolean)
+            If EDP Is Nothing Then EDP = New EditDetailParametre
+            EDP.Commit = value
+        End Set
     End Property
 
     ''' <summary>The member of the parent object whose collection a new record joins.</summary>

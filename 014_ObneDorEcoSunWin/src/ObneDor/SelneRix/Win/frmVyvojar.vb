@@ -26,12 +26,11 @@ Imports DevExpress.Xpo
 Imports DevExpress.Xpo.DB
 Imports DevExpress.Data.Filtering
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class frmVyvojar
     Inherits bXtraFormSelneRix
     Implements iFiscalSelneRixForm
 
-    Friend WithEvents BButtonEditWithFields1 As bButtonEditWithFields
 
     Private Sub btnShowTimer_Click(sender As Object, e As EventArgs) Handles btnShowTimer.Click
     End Sub
