@@ -458,7 +458,7 @@ Public Class EditPenaznyDennikBaseOld
     Private Sub UcPolozkyTlacitka1_PolozkaChanged(ByVal polozka As XPObjectObneDor, ByVal Funkcia As ucPolozkyTlacitka.eFunkcia) Handles pUcPolozkyTlacitka1.PolozkaChanged
         Me.SaldoHelper.NastavDokladPol(polozka)
 
-        If Funkcia = ucPolozkyTlacitka.eFunkcia.Novy Then
+        If Funkcia = ucPolozkyTlacitka.eFunkcia.Nový Then
             Dim Pol As tPenaznyDennik = Me.EditObjectDoklad.Polozky(Me.BindingContext(Me.BindingColPol).Position - 1)
             If Not Me.EditObjectPol.Organizacia Is Nothing Then
                 If Not String.IsNullOrEmpty(Me.EditObjectPol.Organizacia.Nazov) Then

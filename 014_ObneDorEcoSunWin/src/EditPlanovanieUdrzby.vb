@@ -147,7 +147,7 @@ Public Class EditPlanovanieUdrzby
             ' In list-detail-list mode the grid showing this task belongs to the grandparent
             ' panel.
             If ParentPanel.Rezim = ePanelRezim.JeListDetailList Then
-                Dim nadradenyPanel As bPanelData = ParentPanel?.ParentPanel
+                Dim nadradenyPanel As uPanelGrid = ParentPanel?.ParentPanel
                 nadradenyPanel.RefreshGrid()
             Else
                 ParentPanel.RefreshGrid()

@@ -23,12 +23,12 @@ Public Class EditPodKategoriaProjektu
     ''' Must run after InitializeComponent, which creates the editors and grids bound here.
     ''' </summary>
     Private Sub InitProperties()
-        BindXpoTextEdit(BCalcEditCislo, NameOf(PodKategoriaProjektu.Cislo))
-        BindXpoTextEdit(BTextEditKod, NameOf(PodKategoriaProjektu.Kod))
-        BindXpoTextEdit(BTextEditNazov, NameOf(PodKategoriaProjektu.Nazov))
+        BindXpoTextEdit(BCalcEditCislo, NameOf(tPodKategoriaPripadu.Cislo))
+        BindXpoTextEdit(BTextEditKod, NameOf(tPodKategoriaPripadu.Kod))
+        BindXpoTextEdit(BTextEditNazov, NameOf(tPodKategoriaPripadu.Nazov))
 
-        UPanelGridChild1.InitAsChildEdit(Me.EditObject, NameOf(PodKategoriaProjektu.PodPodKategoria), Nothing, AplikaciaWin, True, Nothing, True)
-        UPanelGridChild2.InitAsChildEdit(Me.EditObject, NameOf(PodKategoriaProjektu.PodPodKategoria2), Nothing, AplikaciaWin, True, Nothing, True)
+        UPanelGridChild1.InitAsChildEdit(Me.EditObject, NameOf(tPodKategoriaPripadu.PodPodKategoria), Nothing, AplikaciaWin, True, Nothing, True)
+        UPanelGridChild2.InitAsChildEdit(Me.EditObject, NameOf(tPodKategoriaPripadu.PodPodKategoria2), Nothing, AplikaciaWin, True, Nothing, True)
     End Sub
 
     Private Sub frmEditKategoriaAktivity_Load(sender As Object, e As EventArgs) Handles Me.Load

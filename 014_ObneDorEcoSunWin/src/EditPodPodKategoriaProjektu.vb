@@ -26,9 +26,9 @@ Public Class EditPodPodKategoriaProjektu
 
     Private Sub InitProperties()
         ' NameOf keeps these bindings in step with renamed dPodPodKategoriaProjektu members.
-        BindXpoTextEdit(BCalcEditCislo, NameOf(dPodPodKategoriaProjektu.Cislo))
-        BindXpoTextEdit(BTextEditKod, NameOf(dPodPodKategoriaProjektu.Kod))
-        BindXpoTextEdit(BTextEditNazov, NameOf(dPodPodKategoriaProjektu.Nazov))
+        BindXpoTextEdit(BCalcEditCislo, NameOf(tPodPodKategoriaPripadu.Cislo))
+        BindXpoTextEdit(BTextEditKod, NameOf(tPodPodKategoriaPripadu.Kod))
+        BindXpoTextEdit(BTextEditNazov, NameOf(tPodPodKategoriaPripadu.Nazov))
     End Sub
 
 #End Region

@@ -29,7 +29,7 @@ Public Class EditPracaZaradenia
         Me.BindXpoDateEdit(BDateEditDatum, NameOf(tPracaZaradenie.Datum))
         ' Both lookup lists load through EditUnitOfWork, the same session as the edited record, so
         ' XPO can store a picked class or work type as its reference.
-        Me.BindXpoLookup(BLookUpTrieda, NameOf(tPracaZaradenie.IDTriedy), New XPCollectionSun(Me.EditUnitOfWork, GetType(tPracaTrieda)), NameOf(tPracaZaradenie.Trieda) & "!", NameOf(tPracaTrieda.IDTriedy), NameOf(tPracaTrieda.Sadzba), NameOf(tPracaTrieda.Popis))
+        Me.BindXpoLookup(BLookUpTrieda, NameOf(tPracaTrieda.IDTriedy), New XPCollectionSun(Me.EditUnitOfWork, GetType(tPracaTrieda)), NameOf(tPracaZaradenie.Trieda) & "!", NameOf(tPracaTrieda.IDTriedy), NameOf(tPracaTrieda.Sadzba), NameOf(tPracaTrieda.Popis))
         Me.BindXpoLookup(BLookUpEditXnoPost, tDruhPrace.Fields.Nazov.PropertyName, New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhPrace)), NameOf(tPracaZaradenie.DruhPrace) & "!", tDruhPrace.Fields.Nazov.PropertyName, tDruhPrace.Fields.Popis.PropertyName)
 
         Me.InitPanels()

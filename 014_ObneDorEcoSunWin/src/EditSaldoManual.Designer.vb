@@ -847,19 +847,19 @@ Partial Class EditSaldoManual
         SerializableAppearanceObject1.Options.UseTextOptions = True
         SerializableAppearanceObject1.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         SerializableAppearanceObject1.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Center
-        SerializableAppearanceObject1.TextOptions.WordWrap = DevExpress.Utils.WordWrap.[True]
+        SerializableAppearanceObject1.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
         SerializableAppearanceObject2.Options.UseTextOptions = True
         SerializableAppearanceObject2.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         SerializableAppearanceObject2.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Center
-        SerializableAppearanceObject2.TextOptions.WordWrap = DevExpress.Utils.WordWrap.[True]
+        SerializableAppearanceObject2.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
         SerializableAppearanceObject3.Options.UseTextOptions = True
         SerializableAppearanceObject3.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         SerializableAppearanceObject3.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Center
-        SerializableAppearanceObject3.TextOptions.WordWrap = DevExpress.Utils.WordWrap.[True]
+        SerializableAppearanceObject3.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
         SerializableAppearanceObject4.Options.UseTextOptions = True
         SerializableAppearanceObject4.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         SerializableAppearanceObject4.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Center
-        SerializableAppearanceObject4.TextOptions.WordWrap = DevExpress.Utils.WordWrap.[True]
+        SerializableAppearanceObject4.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
         Me.BLookUpEditBankovyUcet.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Redo, "", -1, True, True, False, EditorButtonImageOptions1, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject1, SerializableAppearanceObject2, SerializableAppearanceObject3, SerializableAppearanceObject4, "Kontrola IBAN na Finančnej správe", Nothing, Nothing, DevExpress.Utils.ToolTipAnchor.Default)})
         Me.BLookUpEditBankovyUcet.Properties.ImmediatePopup = True
         Me.BLookUpEditBankovyUcet.Properties.NullText = "-"

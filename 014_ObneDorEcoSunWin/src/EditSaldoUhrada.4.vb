@@ -32,14 +32,14 @@ Partial Public Class EditSaldoUhrada
                 ' Bind the KR editors only once. PrepocitajSumy runs repeatedly, and rebinding
                 ' would fail or duplicate bindings.
                 If BLookUpEditDruhKR.DataBindings.Count = 0 Then
-                    BindXpoLookupView(BLookUpEditDruhKR, "Druh", GetView(Of tDruhUctDokladu)(), BindProperty(NameOf(tSaldoPol.DruhDokladu)), New String() {tDruhUctDokladu.Fields.Druh.PropertyName, tDruhUctDokladu.Fields.Nazov.PropertyName}, EditSaldoKR, 0, -1, bLookUpEditBase.BindProperty)
+                    BindXpoLookupView(BLookUpEditDruhKR, "Druh", GetView(Of tDruhUctDokladu)(), BindProperty(NameOf(tSaldoPol.DruhDokladu)), New String() {tDruhUctDokladu.Fields.Druh.PropertyName, tDruhUctDokladu.Fields.Nazov.PropertyName}, EditSaldoKR, 0, -1, NameOf(bLookUpEditBase.EditValue))
                     BindXpoTextEdit(BTextEditCisloKR, NameOf(tSaldoPol.CisloDokladu), EditSaldoKR, EditSaldoKR, False)
                     If IsJU Then
-                        BindXpoLookupView(BLookUpEditUcetKR, NameOf(tSaldoPol.DruhPohybu), GetView(Of tPohybCleneniePenaznyDennik)(), NameOf(tSaldoPol.PohybClenenieOid), New String() {NameOf(tSaldoPol.DruhPohybu), NameOf(tSaldoPol.NazovPohybu)}, EditSaldoKR, 0, -1, bLookUpEditBase.BindProperty)
+                        BindXpoLookupView(BLookUpEditUcetKR, NameOf(tSaldoPol.DruhPohybu), GetView(Of tPohybCleneniePenaznyDennik)(), NameOf(tSaldoPol.PohybClenenieOid), New String() {NameOf(tSaldoPol.DruhPohybu), NameOf(tSaldoPol.NazovPohybu)}, EditSaldoKR, 0, -1, NameOf(bLookUpEditBase.EditValue))
                     Else
-                        BindXpoLookupView(BLookUpEditUcetKR, NameOf(tSaldoPol.Ucet), GetView(Of tUcetAnalytika)(DataSpolfunEcoSun.DajCriteriaAnalytUcet()), BindProperty(NameOf(tSaldoPol.Ucet)), {NameOf(tUcetAnalytika.Ucet), NameOf(tUcetAnalytika.Nazov)}, EditSaldoKR, 0, -1, bLookUpEditBase.BindProperty)
+                        BindXpoLookupView(BLookUpEditUcetKR, NameOf(tSaldoPol.Ucet), GetView(Of tUcetAnalytika)(DataSpolfunEcoSun.DajCriteriaAnalytUcet()), BindProperty(NameOf(tSaldoPol.Ucet)), {NameOf(tUcetAnalytika.Ucet), NameOf(tUcetAnalytika.Nazov)}, EditSaldoKR, 0, -1, NameOf(bLookUpEditBase.EditValue))
                     End If
-                    BindXpoLookupView(BLookUpEditHSKR, tHS.Fields.Cislo.PropertyName, GetView(Of tHS)(), BindProperty(NameOf(tSaldoPol.HS)), {tHS.Fields.Cislo.PropertyName, tHS.Fields.Nazov.PropertyName}, EditSaldoKR, 0, -1, bLookUpEditBase.BindProperty)
+                    BindXpoLookupView(BLookUpEditHSKR, tHS.Fields.Cislo.PropertyName, GetView(Of tHS)(), BindProperty(NameOf(tSaldoPol.HS)), {tHS.Fields.Cislo.PropertyName, tHS.Fields.Nazov.PropertyName}, EditSaldoKR, 0, -1, NameOf(bLookUpEditBase.EditValue))
                     BindXpoTextEdit(BCalcEditKR, NameOf(tSaldoPol.Uhrada), EditSaldoKR, EditSaldoKR, False)
                     BCalcEditKR.NastavZaokruhlenie(eZaokruhlenie.NaDveDesatinne, "")
                 End If

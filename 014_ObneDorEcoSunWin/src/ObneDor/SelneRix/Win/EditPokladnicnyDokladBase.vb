@@ -530,7 +530,7 @@ Public Class EditPokladnicnyDokladBase
 
         SaldoHelper.NastavDokladPol(polozka)
 
-        If Funkcia = Fw.Win.ucPolozkyTlacitka.eFunkcia.Novy Then
+        If Funkcia = Fw.Win.ucPolozkyTlacitka.eFunkcia.Nový Then
             ' Position - 1 is the item just before the new one; the new item inherits its VAT rate
             ' and recipient.
             Dim poslednaPol As tPokladnicnyDokladPol = CType(EditObjectDoklad.Polozky(BindingContext(BindingColPol).Position - 1), tPokladnicnyDokladPol)
