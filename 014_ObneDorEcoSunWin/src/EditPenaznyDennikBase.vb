@@ -281,7 +281,7 @@ Public Class EditPenaznyDennikBase
         If CudziaMena Then
             SpolFun.BindXpoTextEdit(pButtonEditKurz, "Kurz", BindingColDoklad, CType(EditObjectDoklad, XPObjectObneDor))
             pButtonEditKurz.MenaKurzu = EditObjectDoklad.AgendaDennik.Mena
-            pButtonEditKurz.Init(Me.pBLookUpEditMena, Nothing, Nothing, Me.pBDateEditDatum, AddressOf NastavPrvky)
+            pButtonEditKurz.Init(Me.pBLookUpEditMena, Nothing, Nothing, Me.pBDateEditDatum, AddressOf NastavPrvky, Nothing, Nothing)
             SpolFun.BindXpoTextEdit(Me.pBCalcEditPrijemCM, "PrijemCM", BindingColPol, EditObjectPol)
             pBCalcEditPrijemCM.NastavZaokruhlenie(eZaokruhlenie.ProCeny)
             SpolFun.BindXpoTextEdit(Me.pBCalcEditVydajCM, "VydajCM", BindingColPol, EditObjectPol)

@@ -102,7 +102,7 @@ Public Class EditPokladnicnyDokladCMold
 
         ' Runs after the currency, foreign-currency flag and date editors are bound, since it
         ' receives those editors.
-        ButtonEditKurz.Init(BLookUpEditMena, Nothing, BCheckEditCM, BDateEditDatum, FuncAktualizujSumarCM)
+        ButtonEditKurz.Init(BLookUpEditMena, Nothing, BCheckEditCM, BDateEditDatum, FuncAktualizujSumarCM, Nothing, Nothing)
 
         BindXpoTextEdit(BCalcEditPrijem, "Prijem", BindingColPol, EditObjectPol)
         BindXpoTextEdit(BCalcEditPrijemZaklad, "PrijemCM", BindingColPol, EditObjectPol)
@@ -110,7 +110,7 @@ Public Class EditPokladnicnyDokladCMold
         BindXpoTextEdit(BCalcEditVydajZaklad, "VydajCM", BindingColPol, EditObjectPol)
         BindXpoTextEdit(BSpinEditPolozka, "Polozka", BindingColPol, EditObjectPol)
         BindXpoLookupView(BLookUpEditXpcProtiUcet, "Ucet",
-                              GetView(Of tUcetAnalytika)(DajCriteriaAnalytUcet), BindProperty("Ucet"),
+                              GetView(Of tUcetAnalytika)(DataSpolfunEcoSun.DajCriteriaAnalytUcet), BindProperty("Ucet"),
                               {"Ucet", "Nazov"}, BindingColPol)
         BindXpoLookupView(BLookUpEditXpcHS, "Cislo",
                               GetView(Of tHS), BindProperty("HS"),

@@ -331,7 +331,7 @@ Partial Public Class EditPrikaz
 
     Private Shared Sub OtvorHBSubor(lCestaSuboru As String, lMenoSuboru As String)
         If Subory.AdresarKontrola(lCestaSuboru) Then
-            Dim CelySub As String = Subory.CestaASubor(lCestaSuboru, lMenoSuboru)
+            Dim CelySub As String = IO.Path.Combine(lCestaSuboru, lMenoSuboru)
             If Subory.SubrKontrola(CelySub) Then
                 Process.Start("explorer.exe", """" & CelySub & """")
             Else

@@ -8,6 +8,10 @@ Imports DevExpress.XtraEditors
 ''' </summary>
 Partial Public Class _frmEditDetail
 
+    ''' <summary>Raised by Uloz just before the record is validated (a form switches on checks that only the
+    ''' validation before a save should make).</summary>
+    Public Event BeforeValidate()
+
     ''' <summary>The data member that binds an editor to the object held in the property (the "!" form).</summary>
     Public Shared Function BindProperty(ByVal vlastnost As String) As String
         Return If(vlastnost.EndsWith("!"), vlastnost, vlastnost & "!")

@@ -296,6 +296,7 @@ Public Class _frmEditDetail
         Dim zrusit As Boolean = False
         RaiseEvent BeforeEditObjectSave(zrusit)
         If zrusit Then Return False
+        RaiseEvent BeforeValidate()
         If Not ValidaciaDat() Then Return False
         _objekt?.Save()
         ' A new record of an edited object's child grid (ChildEdit) joins that object's collection; the owner's form stores it.
