@@ -352,51 +352,51 @@ Public Class PrikazHB
             Return Nothing
         End If
         Select Case otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.SEPA_FRX_TLA_2813001
+            Case eTypyHomeBank.B8130_01P
                 lHB = New XMLGeneratorSEPA_8130(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2805001
+            Case eTypyHomeBank.B8050_01P
                 lHB = New XMLGeneratorSEPA_8050(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2750001
+            Case eTypyHomeBank.B7500_01P
                 lHB = New XMLGeneratorSEPA_7500(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2833001
+            Case eTypyHomeBank.B8330_01P
                 lHB = New XMLGeneratorSEPA_8330(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2730001
+            Case eTypyHomeBank.B7300_01P
                 lHB = New XMLGeneratorSEPA_7300(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2832001
+            Case eTypyHomeBank.B8320_01P
                 lHB = New XMLGeneratorSEPA_8320(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2810001
+            Case eTypyHomeBank.B8100_01P
                 lHB = New XMLGeneratorSEPA_8100(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2837001
+            Case eTypyHomeBank.B8370_01P
                 lHB = New XMLGeneratorSEPA_8370(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2520001
+            Case eTypyHomeBank.B5200_01P
                 lHB = New XMLGeneratorSEPA_5200(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2650001
+            Case eTypyHomeBank.B6500_01P
                 lHB = New XMLGeneratorSEPA_6500(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2560001
+            Case eTypyHomeBank.B5600_01P
                 lHB = New XMLGeneratorSEPA_5600(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2090001
+            Case eTypyHomeBank.B0900_01P
                 lHB = New XMLGeneratorSEPA_0900(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2110001
+            Case eTypyHomeBank.B1100_01P
                 lHB = New XMLGeneratorSEPA_1100(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2111101
+            Case eTypyHomeBank.B1111_01P
                 lHB = New XMLGeneratorSEPA_1111(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2300001
+            Case eTypyHomeBank.B3000_01P
                 lHB = New XMLGeneratorSEPA_3000(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2310001
+            Case eTypyHomeBank.B3100_01P
                 lHB = New XMLGeneratorSEPA_3100(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2020001
+            Case eTypyHomeBank.B0200_01P
                 lHB = New XMLGeneratorSEPA_0200(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2550001
+            Case eTypyHomeBank.B5500_01P
                 lHB = New XMLGeneratorSEPA_5500(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2791001
+            Case eTypyHomeBank.B7910_01P
                 lHB = New XMLGeneratorSEPA_7910(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2109001
+            Case eTypyHomeBank.B1090_01P
                 lHB = New XMLGeneratorSEPA_1090(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_26000001
+            Case eTypyHomeBank.B60000_01P
                 lHB = New XMLGeneratorSEPA_60000(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2667801
+            Case eTypyHomeBank.B6678_01P
                 lHB = New XMLGeneratorSEPA_6678(Me)
-            Case eTypyHomeBank.SEPA_FRX_TLA_2781401
+            Case eTypyHomeBank.B7814_01P
                 lHB = New XMLGeneratorSEPA_7814(Me)
             ' Unlisted SEPA types fall back to the generic ver001_001_03 generator.
             Case Else
@@ -587,15 +587,15 @@ Public Class PrikazHB
         ' Unlisted types leave lHB as Nothing, which the caller reports as having no
         ' generator.
         Select Case otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.FRX_TLA_2020001, eTypyHomeBank.FRX_TLA_2020002
+            Case eTypyHomeBank.B0200_01P, eTypyHomeBank.B0200_02P
                 lHB = New GeneratorHomeBanking_0200(Me)
-            Case eTypyHomeBank.FRX_TLA_2090001, eTypyHomeBank.FRX_TLA_2090002
+            Case eTypyHomeBank.B0900_01P, eTypyHomeBank.B0900_02P
                 lHB = New GeneratoryHomeBanking_0900(Me)
-            Case eTypyHomeBank.FRX_TLA_2110001, eTypyHomeBank.FRX_TLA_2110002
+            Case eTypyHomeBank.B1100_01P, eTypyHomeBank.B1100_02P
                 lHB = New GeneratorHomeBanking_1100(Me)
-            Case eTypyHomeBank.FRX_TLA_2560001
+            Case eTypyHomeBank.B5600_01P
                 lHB = New GeneratorHomeBanking_5600(Me)
-            Case eTypyHomeBank.FRX_TLA_2750001, eTypyHomeBank.FRX_TLA_2750002
+            Case eTypyHomeBank.B7500_01P, eTypyHomeBank.B7500_02P
                 lHB = New GeneratorHomeBanking_7500(Me)
             Case Else
         End Select
@@ -610,51 +610,51 @@ Public Class PrikazHB
         Dim lHB As GeneratorHomeBankingBase = Nothing
 
         Select Case otypHB.XTypHB.IdTypeHB
-            Case eTypyHomeBank.SEPA_HB_3813002
+            Case eTypyHomeBank.B8130_01S
                 lHB = New XMLGeneratorSEPA_8130(Me)
-            Case eTypyHomeBank.SEPA_HB_3805002
+            Case eTypyHomeBank.B8050_01S
                 lHB = New XMLGeneratorSEPA_8050(Me)
-            Case eTypyHomeBank.SEPA_HB_3750001
+            Case eTypyHomeBank.B7500_01S
                 lHB = New XMLGeneratorSEPA_7500(Me)
-            Case eTypyHomeBank.SEPA_HB_3833001
+            Case eTypyHomeBank.B8330_01S
                 lHB = New XMLGeneratorSEPA_8330(Me)
-            Case eTypyHomeBank.SEPA_HB_3730001
+            Case eTypyHomeBank.B7300_01S
                 lHB = New XMLGeneratorSEPA_7300(Me)
-            Case eTypyHomeBank.SEPA_HB_3832001
+            Case eTypyHomeBank.B8320_01S
                 lHB = New XMLGeneratorSEPA_8320(Me)
-            Case eTypyHomeBank.SEPA_HB_3810001
+            Case eTypyHomeBank.B8100_01S
                 lHB = New XMLGeneratorSEPA_8100(Me)
-            Case eTypyHomeBank.SEPA_HB_3837001
+            Case eTypyHomeBank.B8370_01S
                 lHB = New XMLGeneratorSEPA_8370(Me)
-            Case eTypyHomeBank.SEPA_HB_3520001
+            Case eTypyHomeBank.B5200_01S
                 lHB = New XMLGeneratorSEPA_5200(Me)
-            Case eTypyHomeBank.SEPA_HB_3650001
+            Case eTypyHomeBank.B6500_01S
                 lHB = New XMLGeneratorSEPA_6500(Me)
-            Case eTypyHomeBank.SEPA_HB_3560001
+            Case eTypyHomeBank.B5600_01S
                 lHB = New XMLGeneratorSEPA_5600(Me)
-            Case eTypyHomeBank.SEPA_HB_3090001
+            Case eTypyHomeBank.B0900_01S
                 lHB = New XMLGeneratorSEPA_0900(Me)
-            Case eTypyHomeBank.SEPA_HB_3110001
+            Case eTypyHomeBank.B1100_01S
                 lHB = New XMLGeneratorSEPA_1100(Me)
-            Case eTypyHomeBank.SEPA_HB_3111101
+            Case eTypyHomeBank.B1111_01S
                 lHB = New XMLGeneratorSEPA_1111(Me)
-            Case eTypyHomeBank.SEPA_HB_3300002
+            Case eTypyHomeBank.B3000_01S
                 lHB = New XMLGeneratorSEPA_3000(Me)
-            Case eTypyHomeBank.SEPA_HB_3310001
+            Case eTypyHomeBank.B3100_01S
                 lHB = New XMLGeneratorSEPA_3100(Me)
-            Case eTypyHomeBank.SEPA_HB_3020001
+            Case eTypyHomeBank.B0200_01S
                 lHB = New XMLGeneratorSEPA_0200(Me)
-            Case eTypyHomeBank.SEPA_HB_3550001
+            Case eTypyHomeBank.B5500_01S
                 lHB = New XMLGeneratorSEPA_5500(Me)
-            Case eTypyHomeBank.SEPA_HB_3791001
+            Case eTypyHomeBank.B7910_01S
                 lHB = New XMLGeneratorSEPA_7910(Me)
-            Case eTypyHomeBank.SEPA_HB_3109001
+            Case eTypyHomeBank.B1090_01S
                 lHB = New XMLGeneratorSEPA_1090(Me)
-            Case eTypyHomeBank.SEPA_HB_36000001
+            Case eTypyHomeBank.B60000_01S
                 lHB = New XMLGeneratorSEPA_60000(Me)
-            Case eTypyHomeBank.SEPA_HB_3667802
+            Case eTypyHomeBank.B6678_01S
                 lHB = New XMLGeneratorSEPA_6678(Me)
-            Case eTypyHomeBank.SEPA_HB_3781402
+            Case eTypyHomeBank.B7814_01S
                 lHB = New XMLGeneratorSEPA_7814(Me)
             Case Else
                 lHB = New XMLGeneratorSEPA_ver001_001_03(Me)

@@ -52,6 +52,7 @@ Public NotInheritable Class MailyEcoSun
             _skrytaAdresa = If(u.MailyPouziSkrytuAdresu, u.MailySkrytaAdresa, String.Empty)
         End If
         _ulozitDo = If(u.MailyUlozit, u.MailyAdresar, String.Empty)
+        _nastavenia = u
         Return Not String.IsNullOrEmpty(_server)
     End Function
 
@@ -142,6 +143,7 @@ Public NotInheritable Class MailyEcoSun
         For Each a In Adresy(pSkrytaKopia) : sprava.Bcc.Add(a) : Next
         For Each a In Adresy(_skrytaAdresa) : sprava.Bcc.Add(a) : Next
         sprava.Subject = If(pPredmet, String.Empty)
+        sprava.Priority = mailImportance
         Select Case pFormat
             Case eMailyFormatTela.Html
                 sprava.Body = If(pTelo, String.Empty)
