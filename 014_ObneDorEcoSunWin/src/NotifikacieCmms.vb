@@ -42,7 +42,7 @@ Public Class NotifikacieCmms
             Dim lStrPredmet As String = "Notifikačná správa z aplikácie CMMS: Blíži sa termín údržby k zariadeniu " & lZariadenie?.Nazov & " (" & lNazovCmms & ")"
             If lPlan.Zodpovedny IsNot Nothing Then
                 If Not String.IsNullOrEmpty(lPlan.Zodpovedny.Mail) Then
-                    Data.MailyEcoSun.Posli(lPlan.Zodpovedny.Mail, String.Empty, String.Empty, lStrPredmet, lReportMerge, Fw.Base.eMailyFormatTela.Html, Fw.Base.eMailySposobOdoslania.AutomatickyNaPozadi, lSubor)
+                    Data.MailyEcoSun.Posli(lPlan.Zodpovedny.Mail, String.Empty, String.Empty, lStrPredmet, lReportMerge, Fw.Base.eMailyFormatTela.Html, Fw.Base.eMailySposobOdoslania.AutomatickyNaPozadi, {lSubor})
                 End If
             End If
             ' The flag is set and committed even when there is no responsible person or mail

@@ -193,14 +193,14 @@ Public Class NotifikaciePrehliadky : Inherits SunTimerWithBackGroundWorker : Imp
     End Select
 
     If itmPrehliadka.Zodpovedny IsNot Nothing AndAlso Not String.IsNullOrEmpty(itmPrehliadka.Zodpovedny.Mail) Then
-      MailyEcoSun.Posli(itmPrehliadka.Zodpovedny.Mail, String.Empty, String.Empty, Zariadeni1Text, lTextMailu, eMailyFormatTela.Html, eMailySposobOdoslania.Automaticky, SosSubor)
+      MailyEcoSun.Posli(itmPrehliadka.Zodpovedny.Mail, String.Empty, String.Empty, Zariadeni1Text, lTextMailu, eMailyFormatTela.Html, eMailySposobOdoslania.Automaticky, {SosSubor})
     End If
 
     If dalsieAdresy.IsNotEmpty Then
 
       ' Each part between semicolons is passed as it is, without trimming.
       For Each adresa In dalsieAdresy.Split(";"c)
-        MailyEcoSun.Posli(adresa, String.Empty, String.Empty, Zariadeni1Text, lTextMailu, eMailyFormatTela.Html, eMailySposobOdoslania.Automaticky, SosSubor)
+        MailyEcoSun.Posli(adresa, String.Empty, String.Empty, Zariadeni1Text, lTextMailu, eMailyFormatTela.Html, eMailySposobOdoslania.Automaticky, {SosSubor})
       Next
 
     End If

@@ -1313,7 +1313,7 @@ Public Class RunService
                 aLogov.RiadokPridaj(My.Resources.BiAutomatizaciaNeplatneEmaily)
             Else
                 MailyEcoSun.Start(pADE)
-                If MailyEcoSun.Posli(aPlatneAdresy, String.Empty, String.Empty, $"BI: {IO.Path.GetFileNameWithoutExtension(aSubor.Name)}", My.Resources.BiAutomatizaciaMailPriloha, eMailyFormatTela.Plain, CType(903, eMailySposobOdoslania), aSubor) Then
+                If MailyEcoSun.Posli(aPlatneAdresy, String.Empty, String.Empty, $"BI: {IO.Path.GetFileNameWithoutExtension(aSubor.Name)}", My.Resources.BiAutomatizaciaMailPriloha, eMailyFormatTela.Plain, CType(903, eMailySposobOdoslania), {aSubor}) Then
                     aLogov.RiadokPridaj(String.Format(My.Resources.BiAutomatizaciaMailOdoslany, String.Join(", ", aPlatneAdresy)))
                 Else
                     LogPrikazovehoRiadka.Chyba("Aktualizovaný BI prehľad sa nepodarilo odoslať e-mailom.")

@@ -113,7 +113,7 @@ Public Class Schvalovanie
                 aMailBody,
                 eMailyFormatTela.RTF,
                 eMailySposobOdoslania.Postova_schrankia,
-                prilohaInfo)
+                {prilohaInfo})
         End If
 
 
@@ -133,7 +133,7 @@ Public Class Schvalovanie
                             aMailBody,
                             eMailyFormatTela.RTF,
                             eMailySposobOdoslania.Postova_schrankia,
-                            prilohaInfo)
+                            {prilohaInfo})
                     End If
                 Next
             End If
@@ -150,7 +150,7 @@ Public Class Schvalovanie
                 aMailBody,
                 eMailyFormatTela.RTF,
                 eMailySposobOdoslania.Postova_schrankia,
-                prilohaInfo)
+                {prilohaInfo})
         End If
 
     End Sub

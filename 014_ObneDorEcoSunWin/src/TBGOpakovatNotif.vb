@@ -96,10 +96,10 @@ Public Class TBGOpakovatNotif
 				lSouborSos = DataSpolFun.UrobSosSubor(lUloha)
 				If komuKopia Is Nothing Then
 					MailyEcoSun.Posli(komu, String.Empty, String.Empty, pripomenkaNaOdoslanieNazov, predmetMailInfo,
-						eMailyFormatTela.RTF, eMailySposobOdoslania.JeDostupnyNaPozadi, lSouborSos)
+						eMailyFormatTela.RTF, eMailySposobOdoslania.JeDostupnyNaPozadi, {lSouborSos})
 				Else
 					MailyEcoSun.Posli(komu, komuKopia, String.Empty, pripomenkaNaOdoslanieNazov, predmetMailInfo,
-						eMailyFormatTela.RTF, eMailySposobOdoslania.JeDostupnyNaPozadi, lSouborSos)
+						eMailyFormatTela.RTF, eMailySposobOdoslania.JeDostupnyNaPozadi, {lSouborSos})
 				End If
 			End If
 
