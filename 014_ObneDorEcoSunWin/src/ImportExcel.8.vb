@@ -43,7 +43,7 @@ Partial Public Class ImportExcel
         Dim uow As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(oAplikaciaData)
         uow.WriteLog = True
 
-        SplashInit(1000, "Import dát z Excelu", "Počítadlá", "", True, True)
+        AplikaciaWin.SplashInit(1000, "Import dát z Excelu", "Počítadlá", "", True, True)
 
         Dim dld = New List(Of Guid)()
         For i = 5 To MaxPocetZaznamov
@@ -91,7 +91,7 @@ Partial Public Class ImportExcel
                     Continue For
 
                 End If
-                SplashUpdate($"Výrobné číslo: {EvidencneCislo} ", "", i, False)
+                AplikaciaWin.SplashUpdate($"Výrobné číslo: {EvidencneCislo} ", "", i, False)
 
                 ' The reading is the sum of both columns on the counter type. A column name
                 ' starting with "-" is subtracted, so with ExcelStlpec "K", ExcelStlpec2 "-L", K =
@@ -209,7 +209,7 @@ Partial Public Class ImportExcel
         Dim pocetImportovanych As Integer
         Dim pocetChyb As Integer
 
-        SplashInit(maxPocetZaznamov, "Import počítadiel zariadení", "Pocitadla", "", True, True)
+        AplikaciaWin.SplashInit(maxPocetZaznamov, "Import počítadiel zariadení", "Pocitadla", "", True, True)
 
         Dim hladajPodlaTypu As Boolean
 
@@ -376,7 +376,7 @@ Partial Public Class ImportExcel
         Dim uow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(oAplikaciaData)
         uow.WriteLog = True
         Info.Cakaj(True, "Import hospodárskych stredísk")
-        SplashInit(pocetRiadkov, "Import hospodárskych stredísk", "HospodarskeStredisko", "", True, True)
+        AplikaciaWin.SplashInit(pocetRiadkov, "Import hospodárskych stredísk", "HospodarskeStredisko", "", True, True)
 
         For i As Integer = prvyRiadokDat To pocetRiadkov + prvyRiadokDat - 1
             HS_Cislo = GetCellValue(sheet, i, stlpecCisloHS)
@@ -390,7 +390,7 @@ Partial Public Class ImportExcel
             ' Centres without a name are named after their number.
             If String.IsNullOrEmpty(HS_Nazov) Then HS_Nazov = $"Stredisko: {HS_Cislo}"
 
-            SplashUpdate($"Číslo HS: {HS_Cislo}, názov HS: {HS_Nazov}", "", i, False)
+            AplikaciaWin.SplashUpdate($"Číslo HS: {HS_Cislo}, názov HS: {HS_Nazov}", "", i, False)
 
             HSSkupi_Nazov = GetCellValue(sheet, i, stlpecSkupinaHS)
             HSSkupi_Nazov = Retazce.RemoveXtraSpaces(HSSkupi_Nazov)

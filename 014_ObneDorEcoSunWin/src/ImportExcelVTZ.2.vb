@@ -86,7 +86,7 @@ Partial Public Class ImportExcelVTZ
         session.WriteLog = True
 
         Dim sErrors As New Text.StringBuilder()
-        SplashInit(lMaxPocetZaznamov, ml_string(2308, "Import dát z Excelu"), "Prehliadky", String.Empty, True, False)
+        AplikaciaWin.SplashInit(lMaxPocetZaznamov, ml_string(2308, "Import dát z Excelu"), "Prehliadky", String.Empty, True, False)
         For lStlpec7 As Integer = lPrvyRiadokDat To lMaxPocetZaznamov + lPrvyRiadokDat - 1
             ' Rows without an evidence number or with an unknown device are skipped without a
             ' log entry.
@@ -111,7 +111,7 @@ Partial Public Class ImportExcelVTZ
             Else
                 sDruhPrehliadky = Me.GetCellValue(sheet, lStlpec7, sStlpecDruhPrehliadky)
                 If String.IsNullOrEmpty(sDruhPrehliadky) Then Continue For
-                SplashUpdate(String.Format("Evidenčné číslo: {0}, prehliadka : {1}", sEvCislo, sDruhPrehliadky), String.Empty, lStlpec7, False)
+                AplikaciaWin.SplashUpdate(String.Format("Evidenčné číslo: {0}, prehliadka : {1}", sEvCislo, sDruhPrehliadky), String.Empty, lStlpec7, False)
                 sDruhPrehliadky = sDruhPrehliadky.Trim()
                 ' Option Compare Text makes these matches case-insensitive. Any unlisted code
                 ' falls back to "Odborná prehliadka".
@@ -172,7 +172,7 @@ Partial Public Class ImportExcelVTZ
                 datumPlan = datum
             End If
 
-            SplashUpdate("Import prehliadky", String.Format("Evidenčné číslo: {0}", sEvCislo), lStlpec7, False)
+            AplikaciaWin.SplashUpdate("Import prehliadky", String.Format("Evidenčné číslo: {0}", sEvCislo), lStlpec7, False)
 
             ' The performer comes from the ReviznyTechnik column.
             sZodpovedny = Me.GetCellValue(sheet, lStlpec7, sStlpecReviznyTechnik)
@@ -488,7 +488,7 @@ Partial Public Class ImportExcelVTZ
             End If
         Next
 
-        SplashClose(False)
+        AplikaciaWin.SplashClose(False)
 
         ' Only messages collected in sErrors go to this file. Rows skipped with Continue For
         ' are not listed.

@@ -43,7 +43,7 @@ Public Class Schvalovanie
         Dim prilohy As New List(Of IO.FileInfo)
         Dim Prilohovysubor As IO.FileInfo
         If lAplikaciaData.SpolocneAppData.CC Then
-            If uloha.Pripad IsNot Nothing AndAlso uloha.Pripad.Typ = eTypPripadu.Poziadavka AndAlso uloha.SchvalovanieStav = EnumStavSchvalovania.SchvalovanieUlohy_Schvalene AndAlso uloha.Aktivita IsNot Nothing AndAlso uloha.Aktivita.Nazov = Data.Konstanty.STR_TypUlohyFinalneSchvalovanie Then
+            If uloha.Pripad IsNot Nothing AndAlso uloha.Pripad.Typ = eTypPripadu.Schvaľovanie AndAlso uloha.SchvalovanieStav = EnumStavSchvalovania.Schválené AndAlso uloha.Aktivita IsNot Nothing AndAlso uloha.Aktivita.Nazov = Data.Konstanty.STR_TypUlohyFinalneSchvalovanie Then
                 Dim mailaQuestor As String = "accounting.services@client-one.example"
                 Dim lKategoria As String = "CC"
                 Dim lFinalneSchvalenieMail As Object = Nothing
@@ -85,11 +85,11 @@ Public Class Schvalovanie
         ' mail. It only controls the requester and rejection mails below.
         If Not lAplikaciaData.Nastavenia.Uzivatel.CrmUlohyInfoMailDokoncena Then Return
 
-        If uloha.Pripad IsNot Nothing AndAlso uloha.Pripad.Typ = eTypPripadu.Poziadavka Then
-            If uloha.SchvalovanieStav = EnumStavSchvalovania.SchvalovanieUlohy_Schvalene Then
+        If uloha.Pripad IsNot Nothing AndAlso uloha.Pripad.Typ = eTypPripadu.Schvaľovanie Then
+            If uloha.SchvalovanieStav = EnumStavSchvalovania.Schválené Then
                 subject = String.Format(My.Resources.Pro_Schvalovanie_SchvalenaPoziadavka01, uloha.Pripad.Popis, NazovPripadu)
                 aMailBody = MailyMerge.Jeden(lAplikaciaData, ulohaCollectionSun, "MailyMerge_SchvalenaUloha.rtf")
-            ElseIf uloha.SchvalovanieStav = EnumStavSchvalovania.SchvalovanieUlohy_Odmietnute Then
+            ElseIf uloha.SchvalovanieStav = EnumStavSchvalovania.Odmietnuté Then
                 subject = String.Format(My.Resources.Pro_Schvalovanie_OdmietnutaPoziadavka01, uloha.Pripad.Popis, NazovPripadu)
                 aMailBody = MailyMerge.Jeden(lAplikaciaData, ulohaCollectionSun, "MailyMerge_OdmietnutaUloha.rtf")
             Else
@@ -117,7 +117,7 @@ Public Class Schvalovanie
         End If
 
 
-        If lAplikaciaData.SpolocneAppData.CC AndAlso uloha.Pripad IsNot Nothing AndAlso uloha.Pripad.Typ = eTypPripadu.Poziadavka AndAlso uloha.SchvalovanieStav = EnumStavSchvalovania.SchvalovanieUlohy_Odmietnute Then
+        If lAplikaciaData.SpolocneAppData.CC AndAlso uloha.Pripad IsNot Nothing AndAlso uloha.Pripad.Typ = eTypPripadu.Schvaľovanie AndAlso uloha.SchvalovanieStav = EnumStavSchvalovania.Odmietnuté Then
             subject = String.Format(My.Resources.Pro_Schvalovanie_OdmietnuteSchvalenieKPripaduC0, CisloPripadu)
             aMailBody = MailyMerge.Jeden(lAplikaciaData, ulohaCollectionSun, "MailyMerge_OdmietnutaUloha.rtf")
             Dim NadPripad As tPredpisPripad = uloha.Pripad.PredpisPripad
@@ -139,7 +139,7 @@ Public Class Schvalovanie
             End If
         End If
 
-        If lAplikaciaData.SpolocneAppData.SG AndAlso uloha.Pripad IsNot Nothing AndAlso uloha.Pripad.Typ = eTypPripadu.Poziadavka AndAlso uloha.SchvalovanieStav = EnumStavSchvalovania.SchvalovanieUlohy_Odmietnute Then
+        If lAplikaciaData.SpolocneAppData.SG AndAlso uloha.Pripad IsNot Nothing AndAlso uloha.Pripad.Typ = eTypPripadu.Schvaľovanie AndAlso uloha.SchvalovanieStav = EnumStavSchvalovania.Odmietnuté Then
             subject = String.Format(My.Resources.Pro_Schvalovanie_JePotrebnePridelitZodpovednuOsobu01, uloha.Pripad.Popis, NazovPripadu)
             aMailBody = MailyMerge.Jeden(lAplikaciaData, ulohaCollectionSun, "MailyMerge_OdmietnutaUloha.rtf")
             MailyEcoSun.Posli(
@@ -156,11 +156,11 @@ Public Class Schvalovanie
     End Sub
     Public Shared Sub NastavCelkovyStavPripadu(lUow As UnitOfWorkEcoSun, ParentPanel As uPanelGrid, EditUloha As tUloha)
         Dim PocetSchvalovacichUloh As Integer = CInt(lUow.Evaluate(GetType(tUloha), CriteriaOperator.Parse("Count()"), CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ?", EditUloha.Pripad, "Schvaľovanie")))
-        Dim PocetSchvalenychUloh As Integer = CInt(lUow.Evaluate(GetType(tUloha), CriteriaOperator.Parse("Count()"), CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND SchvalovanieStav = ?", EditUloha.Pripad, "Schvaľovanie", EnumStavSchvalovania.SchvalovanieUlohy_Schvalene)))
+        Dim PocetSchvalenychUloh As Integer = CInt(lUow.Evaluate(GetType(tUloha), CriteriaOperator.Parse("Count()"), CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND SchvalovanieStav = ?", EditUloha.Pripad, "Schvaľovanie", EnumStavSchvalovania.Schválené)))
         ' Final approval is counted by the activity name in Konstanty, while all the other counts
         ' use "Schvaľovanie".
-        Dim PocetFinalnychSchvalenychUloh As Integer = CInt(lUow.Evaluate(GetType(tUloha), CriteriaOperator.Parse("Count()"), CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND SchvalovanieStav = ?", EditUloha.Pripad, Data.Konstanty.STR_TypUlohyFinalneSchvalovanie, EnumStavSchvalovania.SchvalovanieUlohy_Schvalene)))
-        Dim PocetOdmietnutychUloh As Integer = CInt(lUow.Evaluate(GetType(tUloha), CriteriaOperator.Parse("Count()"), CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND SchvalovanieStav = ?", EditUloha.Pripad, "Schvaľovanie", EnumStavSchvalovania.SchvalovanieUlohy_Odmietnute)))
+        Dim PocetFinalnychSchvalenychUloh As Integer = CInt(lUow.Evaluate(GetType(tUloha), CriteriaOperator.Parse("Count()"), CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND SchvalovanieStav = ?", EditUloha.Pripad, Data.Konstanty.STR_TypUlohyFinalneSchvalovanie, EnumStavSchvalovania.Schválené)))
+        Dim PocetOdmietnutychUloh As Integer = CInt(lUow.Evaluate(GetType(tUloha), CriteriaOperator.Parse("Count()"), CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND SchvalovanieStav = ?", EditUloha.Pripad, "Schvaľovanie", EnumStavSchvalovania.Odmietnuté)))
 
         Dim PocetDokoncenychSchvalovacichUloh As Integer = CInt(lUow.Evaluate(GetType(tUloha), CriteriaOperator.Parse("Count()"), CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND Dokoncene = 1", EditUloha.Pripad, "Schvaľovanie")))
         Dim PocetAktualnychSchvalovacichUloh As Integer = CInt(lUow.Evaluate(GetType(tUloha), CriteriaOperator.Parse("Count()"), CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND Dokoncene = 0", EditUloha.Pripad, "Schvaľovanie")))
@@ -171,7 +171,7 @@ Public Class Schvalovanie
         ' even if one of them was rejected.
         If PocetDokoncenychSchvalovacichUloh < PocetSchvalovacichUloh Then
             'Rapid Fire - najprv sa vytvorí schvaľovacia Úloha a potom hneď aj dokončí ako schválená... hneď naspäť zmením stav prípadu na Čaká na schvál.
-            AktualnyPripad.StavSchvalovania = eStavSchvalovania.CakaNaSchvalenie
+            AktualnyPripad.StavSchvalovania = eStavSchvalovania.Prebieha
             AktualnyPripad.SchvalovanieDatum = Now
             AktualnyPripad.AktualnySchvalovatel = NastavAktualnehoSchvalovatela(lUow, AktualnyPripad)
             AktualnyPripad.PoslednySchvalovatel = lUow.AplikaciaData.AktualnyUzivatel(lUow)
@@ -179,7 +179,7 @@ Public Class Schvalovanie
             If ParentPanel IsNot Nothing AndAlso ParentPanel.ParentPanel IsNot Nothing Then ParentPanel.ParentPanel.RefreshGrid()
         ElseIf PocetFinalnychSchvalenychUloh > 0 Then
         ElseIf PocetOdmietnutychUloh > 0 Then
-            AktualnyPripad.StavSchvalovania = eStavSchvalovania.Odmietnute
+            AktualnyPripad.StavSchvalovania = eStavSchvalovania.Odmietnuté
             AktualnyPripad.SchvalovanieDatum = Now
             AktualnyPripad.AktualnySchvalovatel = NastavAktualnehoSchvalovatela(lUow, AktualnyPripad)
             AktualnyPripad.PoslednySchvalovatel = lUow.AplikaciaData.AktualnyUzivatel(lUow)
@@ -190,9 +190,9 @@ Public Class Schvalovanie
             ' approved plus one forwarded give CakaNaSchvalenie. With no approval tasks at all,
             ' every count is 0 and 0 = 0, so the case becomes Schvalene.
             If PocetSchvalovacichUloh = PocetSchvalenychUloh Then
-                AktualnyPripad.StavSchvalovania = eStavSchvalovania.Schvalene
+                AktualnyPripad.StavSchvalovania = eStavSchvalovania.Schválené
             Else
-                AktualnyPripad.StavSchvalovania = eStavSchvalovania.CakaNaSchvalenie
+                AktualnyPripad.StavSchvalovania = eStavSchvalovania.Prebieha
             End If
             AktualnyPripad.SchvalovanieDatum = Now
             AktualnyPripad.AktualnySchvalovatel = NastavAktualnehoSchvalovatela(lUow, AktualnyPripad)
@@ -212,7 +212,7 @@ Public Class Schvalovanie
 
         ' Both a freshly created request and one already waiting count as pending. If several
         ' tasks match, the criteria do not determine which one's responsible user is returned.
-        Dim Uloha As tUloha = lUow.FindObject(Of tUloha)(CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND (SchvalovanieStav = ? OR SchvalovanieStav = ?)", lPripad, "Schvaľovanie", EnumStavSchvalovania.SchvalovanieUlohy_VznikZiadostOSchvalenie, EnumStavSchvalovania.SchvalovanieUlohy_CakaNaSchvalenie))
+        Dim Uloha As tUloha = lUow.FindObject(Of tUloha)(CriteriaOperator.Parse("Pripad = ? AND PlanAktivita.Nazov = ? AND (SchvalovanieStav = ? OR SchvalovanieStav = ?)", lPripad, "Schvaľovanie", EnumStavSchvalovania.Vyžiadané_schválenie, EnumStavSchvalovania.Na_schválenie))
         If Uloha IsNot Nothing Then
             AktualnySchvalovatel = Uloha.Zodpovedny
             ' Side effect: the found task is saved and committed as well.
@@ -258,15 +258,15 @@ Public Class Schvalovanie
             Return
         Else
             Select Case lStavSchvalovania
-                Case EnumStavSchvalovania.SchvalovanieUlohy_Schvalene
+                Case EnumStavSchvalovania.Schválené
                     lTypAktivityNazov = My.Resources.Pro_Schvalovanie_Schvalit
                     lPopisUlohy = My.Resources.Pro_Schvalovanie_Schvalenych
                     lZaciatokPopisu = String.Format(My.Resources.Pro_Schvalovanie_Schvalene0, vbNewLine)
-                Case EnumStavSchvalovania.SchvalovanieUlohy_PosunutaDalej
+                Case EnumStavSchvalovania.Schválené_a_posunuté
                     lTypAktivityNazov = My.Resources.Pro_Schvalovanie_SchvalitAPosunut
                     lPopisUlohy = My.Resources.Pro_Schvalovanie_SchvalenychAPosunutych
                     lZaciatokPopisu = My.Resources.Pro_Schvalovanie_SchvaleneAPosunuteNaPouzivatela
-                Case EnumStavSchvalovania.SchvalovanieUlohy_PresunutaNaDalsieho
+                Case EnumStavSchvalovania.Presunuté
                     lTypAktivityNazov = My.Resources.Pro_Schvalovanie_Presunut
                     lPopisUlohy = My.Resources.Pro_Schvalovanie_Presunutych
                     lZaciatokPopisu = My.Resources.Pro_Schvalovanie_PresunuteNaPouzivatela
@@ -278,7 +278,7 @@ Public Class Schvalovanie
                 Dim EditSchvalovanieUloha As New EditSchvalovanie(lUow, lVolanyPanel.oAplikaciaWin, obj, lVolanyPanel, lStavSchvalovania)
                 ' For plain approval, approver, deadline and order are hidden. So lZodpovedny
                 ' stays Nothing and the deadline falls back to tomorrow.
-                If lStavSchvalovania = EnumStavSchvalovania.SchvalovanieUlohy_Schvalene Then
+                If lStavSchvalovania = EnumStavSchvalovania.Schválené Then
                     EditSchvalovanieUloha.LayoutControlItemSchvalovatel.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                     EditSchvalovanieUloha.LayoutControlItemTerminDo.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                     EditSchvalovanieUloha.LayoutControlItemPoradie.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
@@ -303,7 +303,7 @@ Public Class Schvalovanie
                             ' Tasks that are already finished, or that do not belong to a request
                             ' case, are skipped silently. Example: 5 selected with 2 already done
                             ' reports 3 in the final message.
-                            If Not lUloha.Dokoncene AndAlso lUloha.Pripad IsNot Nothing AndAlso lUloha.Pripad.Typ = eTypPripadu.Poziadavka Then
+                            If Not lUloha.Dokoncene AndAlso lUloha.Pripad IsNot Nothing AndAlso lUloha.Pripad.Typ = eTypPripadu.Schvaľovanie Then
                                 lPocetOznacenychZaznamov += 1
                                 lPrefix = My.Resources.Pro_Schvalovanie_UlohaPrePripadC
                                 If OznaceneRiadky.Length > 1 Then
@@ -320,7 +320,7 @@ Public Class Schvalovanie
                                 Dim lZaciatokPopisuUlohy As String = lZaciatokPopisu
                                 ' The approver's surname is added to the description only for
                                 ' forward or reassign, and only when an approver was chosen.
-                                If (lStavSchvalovania = EnumStavSchvalovania.SchvalovanieUlohy_PosunutaDalej OrElse lStavSchvalovania = EnumStavSchvalovania.SchvalovanieUlohy_PresunutaNaDalsieho) AndAlso lZodpovedny IsNot Nothing Then
+                                If (lStavSchvalovania = EnumStavSchvalovania.Schválené_a_posunuté OrElse lStavSchvalovania = EnumStavSchvalovania.Presunuté) AndAlso lZodpovedny IsNot Nothing Then
                                     lZodpovednyMeno = "'" & lZodpovedny.Priezvisko & "'"
                                     lZaciatokPopisuUlohy &= lZodpovednyMeno & vbNewLine
                                 End If
@@ -329,10 +329,10 @@ Public Class Schvalovanie
                                 ' The completion mail is sent only for approval. Forwarded or
                                 ' reassigned tasks send their own mail when the follow-up task is
                                 ' created.
-                                If lStavSchvalovania = EnumStavSchvalovania.SchvalovanieUlohy_Schvalene Then PosliMailPriDokonceniSchvalovania(lUow, lUloha)
-                                If lStavSchvalovania = EnumStavSchvalovania.SchvalovanieUlohy_CakaNaSchvalenie OrElse lStavSchvalovania = EnumStavSchvalovania.SchvalovanieUlohy_PosunutaDalej OrElse lStavSchvalovania = EnumStavSchvalovania.SchvalovanieUlohy_PresunutaNaDalsieho Then
+                                If lStavSchvalovania = EnumStavSchvalovania.Schválené Then PosliMailPriDokonceniSchvalovania(lUow, lUloha)
+                                If lStavSchvalovania = EnumStavSchvalovania.Na_schválenie OrElse lStavSchvalovania = EnumStavSchvalovania.Schválené_a_posunuté OrElse lStavSchvalovania = EnumStavSchvalovania.Presunuté Then
                                     Dim AktualnyPripad As tPripad = lUloha.Pripad ' nie je tu 0, kontrolu resim dole
-                                    AktualnyPripad.StavSchvalovania = eStavSchvalovania.CakaNaSchvalenie
+                                    AktualnyPripad.StavSchvalovania = eStavSchvalovania.Prebieha
                                     AktualnyPripad.SchvalovanieDatum = Now
                                     ' The approver computed here is overwritten when the follow-up
                                     ' task is created. That task's responsible user becomes the
@@ -371,11 +371,11 @@ Public Class Schvalovanie
         ActTask = New tUloha(lUow)
         Dim lZadanie As String
         Select Case lStavSchvalovania
-            Case EnumStavSchvalovania.SchvalovanieUlohy_PosunutaDalej
+            Case EnumStavSchvalovania.Schválené_a_posunuté
                 lZadanie = My.Resources.Pro_Schvalovanie_PosunutaPoziadavkaNaSchvalenie
-            Case EnumStavSchvalovania.SchvalovanieUlohy_CakaNaSchvalenie
+            Case EnumStavSchvalovania.Na_schválenie
                 lZadanie = My.Resources.Pro_Schvalovanie_VyziadaneSchvalenie
-            Case EnumStavSchvalovania.SchvalovanieUlohy_PresunutaNaDalsieho
+            Case EnumStavSchvalovania.Presunuté
                 lZadanie = My.Resources.Pro_Schvalovanie_PresunutaPoziadavkaNaSchvalenie
             Case Else
                 lZadanie = My.Resources.Pro_Schvalovanie_PoziadavkaNaSchvalenie

@@ -514,7 +514,7 @@ Public Class AplikaciaWin
 
     End Sub
     Public Shared Sub SplashInit(
-                                Dlzka As Integer, MainText As String, TextA As String, textB As String,
+                                Dlzka As Integer, MainText As String, Optional TextA As String = "", Optional textB As String = "",
                                 Optional VypniWait As Boolean = True, Optional Cancel As Boolean = False
                                 )
 
