@@ -504,16 +504,16 @@ Partial Public Class ImportExcel
         Select Case lPriorita
 
             Case "0"
-                Return EnumPriorita.Vysoka
+                Return EnumPriorita.Vysoká
 
             Case "1"
-                Return EnumPriorita.Normalna
+                Return EnumPriorita.Normálna
 
             Case "2"
-                Return EnumPriorita.Nizka
+                Return EnumPriorita.Nízka
 
             Case Else
-                Return EnumPriorita.Normalna
+                Return EnumPriorita.Normálna
         End Select
 
     End Function

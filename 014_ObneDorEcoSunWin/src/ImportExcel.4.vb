@@ -205,7 +205,7 @@ Partial Public Class ImportExcel
 
 			' Mail goes through the same AddCislo path as phone numbers, so it is cut to the Cislo
 			' length too.
-			DatoveFunkcieEcosun.AddCislo(prOsoby, uowT, Left(telefon, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Telefon)
+			DatoveFunkcieEcosun.AddCislo(prOsoby, uowT, Left(telefon, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Telefón)
 			DatoveFunkcieEcosun.AddCislo(prOsoby, uowT, Left(mobil, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Mobil)
 			DatoveFunkcieEcosun.AddCislo(prOsoby, uowT, Left(fax, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Fax)
 			DatoveFunkcieEcosun.AddCislo(prOsoby, uowT, Left(mail, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo")), eTypCisla.Mail)

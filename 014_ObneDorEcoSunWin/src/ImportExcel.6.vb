@@ -130,7 +130,7 @@ Partial Public Class ImportExcel
 				'Vyhladam sumu faktury v RZS v agende pohladavky - počítam s Poliom CmPredpis 
 				Dim saldoFa As tSaldo = Nothing
 
-				saldoFa = uof.FindObject(Of tSaldo)(CriteriaOperator.Parse($"{NameOf(tSaldo.VarSymbol)} = ? and {NameOf(tSaldo.CisloDokladu)} = ? and {NameOf(tSaldo.Agenda)} = ? and {NameOf(tSaldo.Typ)} = ? and {NameOf(tSaldo.CudziaMena)} = ? and {NameOf(tSaldo.Mena)}.{NameOf(tMena.KodMeny)} = ?", cisloFa, cisloFa, eSaldoAgenda.Pohladavky, eTypNorritec.Faktura, True, "CZK"))
+				saldoFa = uof.FindObject(Of tSaldo)(CriteriaOperator.Parse($"{NameOf(tSaldo.VarSymbol)} = ? and {NameOf(tSaldo.CisloDokladu)} = ? and {NameOf(tSaldo.Agenda)} = ? and {NameOf(tSaldo.Typ)} = ? and {NameOf(tSaldo.CudziaMena)} = ? and {NameOf(tSaldo.Mena)}.{NameOf(tMena.KodMeny)} = ?", cisloFa, cisloFa, eSaldoAgenda.Pohladavky, eTypNorritec.Pohľadávky, True, "CZK"))
 
 				If saldoFa Is Nothing Then
 					nenajdeneNorritec = String.Concat(nenajdeneNorritec, vbCrLf, "Číslo FA: ", cisloFa,
@@ -170,11 +170,11 @@ Partial Public Class ImportExcel
 
 				Dim saldoUhrada As tSaldoPol = uof.FindObject(Of tSaldoPol)(
 															CriteriaOperator.Parse($"{NameOf(tSaldoPol.Saldo)}.Oid=? and {NameOf(tSaldoPol.Saldo)}.{NameOf(tSaldo.Organizacia)}.{NameOf(tOrganizacia.Nazov)} = ? and {NameOf(tSaldoPol.Saldo)}.{NameOf(tSaldo.Agenda)} = ? and {NameOf(tSaldoPol.CudziaMena)} = ? and {NameOf(tSaldoPol.Typ)} = ?",
-														saldoFa.Oid, saldoFa.Organizacia.Nazov, saldoFa.Agenda, saldoFa.CudziaMena, eSaldoPolTyp.Uhrada))
+														saldoFa.Oid, saldoFa.Organizacia.Nazov, saldoFa.Agenda, saldoFa.CudziaMena, eSaldoPolTyp.Úhrada))
 
 				If saldoUhrada Is Nothing Then
 					saldoUhrada = New tSaldoPol(uof)
-					saldoUhrada.Typ = eSaldoPolTyp.Uhrada
+					saldoUhrada.Typ = eSaldoPolTyp.Úhrada
 					saldoUhrada.CisloDokladu = cisloFa
 					saldoUhrada.CudziaMena = saldoFa.CudziaMena
 					saldoUhrada.Saldo = saldoFa
@@ -664,7 +664,7 @@ Partial Public Class ImportExcel
 
 						If uhradaImport Is Nothing Then
 							uhradaImport = New tSaldoPol(uof)
-							uhradaImport.Typ = eSaldoPolTyp.Uhrada
+							uhradaImport.Typ = eSaldoPolTyp.Úhrada
 							uhradaImport.Saldo = RootSaldoLINQ
 							RootSaldoLINQ.Polozky.Add(uhradaImport)
 

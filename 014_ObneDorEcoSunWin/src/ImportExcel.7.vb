@@ -15,23 +15,23 @@ Partial Public Class ImportExcel
 #Region " Saldo "
 
 	Private Function DajTypNorritec(ByVal rowTypNorritec As String) As (ÚčtovanýSaldo As eSaldoAgenda, TypNorritec As eTypNorritec)
-		If rowTypNorritec.IsEmpty() Then Return (eSaldoAgenda.Faktúry_vystavené, eTypNorritec.Pohľadávka)
+		If rowTypNorritec.IsEmpty() Then Return (eSaldoAgenda.FaktúryVystavené, eTypNorritec.Pohľadávky)
 
 		If rowTypNorritec.Equals("OF") _
 		Or rowTypNorritec.Equals("VF") _
 		Or rowTypNorritec.Equals("FV") _
 		Or rowTypNorritec.Equals("P") Then
-			Return (eSaldoAgenda.Faktúry_vystavené, eTypNorritec.Pohľadávka)
+			Return (eSaldoAgenda.FaktúryVystavené, eTypNorritec.Pohľadávky)
 		ElseIf rowTypNorritec.Equals("DF") _
 			Or rowTypNorritec.Equals("FD") _
 			Or rowTypNorritec.Equals("Z") Then
 			' DF, FD and Z map to the negated issued-invoice agenda and the negated receivable
 			' type, which is how the received or payable side is expressed.
-			Return (CType(-eSaldoAgenda.Faktúry_vystavené, eSaldoAgenda), CType(-eTypNorritec.Pohľadávka, eTypNorritec))
+			Return (CType(-eSaldoAgenda.FaktúryVystavené, eSaldoAgenda), CType(-eTypNorritec.Pohľadávky, eTypNorritec))
 		Else
 			' Unknown codes fall back to issued invoices and receivable, the same as an empty
 			' code.
-			Return (eSaldoAgenda.Faktúry_vystavené, eTypNorritec.Pohľadávka)
+			Return (eSaldoAgenda.FaktúryVystavené, eTypNorritec.Pohľadávky)
 		End If
 	End Function
 
@@ -42,22 +42,22 @@ Partial Public Class ImportExcel
 			Case "Nešpecifikované"
 				Return eSaldoAgenda.Nešpecifikované
 			Case "Faktúry vystavené"
-				Return eSaldoAgenda.Faktúry_vystavené
+				Return eSaldoAgenda.FaktúryVystavené
 			Case "Faktúry prijaté"
 				' The received counterpart of each agenda is the negated value of the issued one.
-				Return -eSaldoAgenda.Faktúry_vystavené
+				Return -eSaldoAgenda.FaktúryVystavené
 			Case "Predfaktúry vystavené"
-				Return eSaldoAgenda.Predfaktúry_vystavené
+				Return eSaldoAgenda.PredfaktúryVystavené
 			Case "Predfaktúry prijaté"
-				Return -eSaldoAgenda.Predfaktúry_vystavené
+				Return -eSaldoAgenda.PredfaktúryVystavené
 			Case "Preddavkové faktúry vystavené"
-				Return eSaldoAgenda.Preddavkové_faktúry_vystavené
+				Return eSaldoAgenda.PreddavkovéFaktúryVystavené
 			Case "Preddavkové faktúry prijaté"
-				Return -eSaldoAgenda.Preddavkové_faktúry_vystavené
+				Return -eSaldoAgenda.PreddavkovéFaktúryVystavené
 			Case "Iné pohľadávky"
-				Return eSaldoAgenda.Ostatné_pohľadávky
+				Return eSaldoAgenda.InéPohľadávky
 			Case "Iné záväzky"
-				Return -eSaldoAgenda.Ostatné_pohľadávky
+				Return -eSaldoAgenda.InéPohľadávky
 		End Select
 
 		' An unlisted agenda name gives 0, the same as an empty one.

@@ -621,9 +621,9 @@ Friend Class ImportExcelJu
 			'zaradenie majetku, dohladanie uctov, odpisovej skupiny a ostatnych udajov skupiny
 			If Not String.IsNullOrEmpty(rowTyp) Then
 				If rowTyp.ToLower.Contains("nehmotny") OrElse rowTyp.ToLower.Contains("nehmotný") Then
-					oMajetokOdpisovany.Typ = eMajetokTyp.Nehmotny
+					oMajetokOdpisovany.Typ = eMajetokTyp.Nehmotný
 				ElseIf rowTyp.ToLower.Contains("hmotny") OrElse rowTyp.ToLower.Contains("hmotný") Then
-					oMajetokOdpisovany.Typ = eMajetokTyp.Hmotny
+					oMajetokOdpisovany.Typ = eMajetokTyp.Hmotný
 				End If
 			End If
 			If ExtensionsString.IsNotEmpty(rowDruh) AndAlso (Not String.IsNullOrEmpty(rowDruh)) Then
@@ -852,11 +852,11 @@ Friend Class ImportExcelJu
 		If String.IsNullOrEmpty(rowDanovyOdpis) Then Return eMajetokOdpis.Nezvolene
 
 		If rowDanovyOdpis.ToLower().Contains("rovnomern") AndAlso rowDanovyOdpis.ToLower().Contains("mesa") Then
-			Return eMajetokOdpis.RovnomernyMesacny
+			Return eMajetokOdpis.RovnomernýMesačný
 		ElseIf rowDanovyOdpis.ToLower().Contains("chlen") Then
 			Return eMajetokOdpis.Clenenym
 		ElseIf rowDanovyOdpis.ToLower().Contains("nezmenen") Then
-			Return eMajetokOdpis.Nezmeneny
+			Return eMajetokOdpis.Nezmenený
 		Else
 			Return eMajetokOdpis.Nezvolene
 		End If
@@ -1005,18 +1005,18 @@ Friend Class ImportExcelJu
 	End Sub
 
 	Private Function DajTypMajetku(hodnota As String) As eMajetokTyp
-		If hodnota Is Nothing Then Return eMajetokTyp.hmotny
+		If hodnota Is Nothing Then Return eMajetokTyp.Hmotný
 
 		hodnota = hodnota.ToLower.Trim()
 		Select Case hodnota
 			Case "hmotny", "hmotný", "h"
-				Return eMajetokTyp.hmotny
+				Return eMajetokTyp.Hmotný
 
 			Case "nehmotny", "nehmotný", "n"
-				Return eMajetokTyp.nehmotny
+				Return eMajetokTyp.Nehmotný
 
 			Case Else
-				Return eMajetokTyp.hmotny
+				Return eMajetokTyp.Hmotný
 		End Select
 	End Function
 

@@ -529,7 +529,7 @@ Partial Public Class ImportExcelVTZ
             lOsoba.Poznamka = RTFformatter.Rtf
 
             ' Each value, mail included, is cut to the length of tKomunikacneCislo.Cislo.
-            AddCislo(lOsoba, Uow, Left(lTelefon, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), NameOf(tKomunikacneCislo.Cislo), False)), eTypCisla.Telefon)
+            AddCislo(lOsoba, Uow, Left(lTelefon, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), NameOf(tKomunikacneCislo.Cislo), False)), eTypCisla.Telefón)
             AddCislo(lOsoba, Uow, Left(lMobil, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), NameOf(tKomunikacneCislo.Cislo), False)), eTypCisla.Mobil)
             AddCislo(lOsoba, Uow, Left(lFax, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), NameOf(tKomunikacneCislo.Cislo), False)), eTypCisla.Fax)
             AddCislo(lOsoba, Uow, Left(lMail, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), NameOf(tKomunikacneCislo.Cislo), False)), eTypCisla.Mail)

@@ -113,10 +113,10 @@ Partial Public Class ImportExcelVTZ
             recordTextBox.Text = cellPoznamka
             newOsoba.Poznamka = recordTextBox.Rtf
 
-            DatoveFunkcieEcosun.AddCislo(newOsoba, unitOfWork, Left(cellTelefon, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo", False)), eTypCisla.Telefon)
-            DatoveFunkcieEcosun.AddCislo(newOsoba, unitOfWork, Left(cellMobil, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo", False)), eTypCisla.MobilSluzobny)
+            DatoveFunkcieEcosun.AddCislo(newOsoba, unitOfWork, Left(cellTelefon, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo", False)), eTypCisla.Telefón)
+            DatoveFunkcieEcosun.AddCislo(newOsoba, unitOfWork, Left(cellMobil, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo", False)), eTypCisla.Mobil)
             DatoveFunkcieEcosun.AddCislo(newOsoba, unitOfWork, Left(cellFax, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo", False)), eTypCisla.Fax)
-            DatoveFunkcieEcosun.AddCislo(newOsoba, unitOfWork, Left(cellMail, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo", False)), eTypCisla.Email)
+            DatoveFunkcieEcosun.AddCislo(newOsoba, unitOfWork, Left(cellMail, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), "Cislo", False)), eTypCisla.Mail)
             cellOrganizacia.Osoby.Add(newOsoba)
 
             newOsoba.OsobaJeSkolena = True

@@ -81,7 +81,7 @@ Public Class ImportHistorieMailovEcosun : Inherits ImportHistorieMailovZ
 
 					If PotrebujemNajstVsetko = True Then
 						'najsť zoznam s reg + REG, ak bude existonovať
-						najdeneZoznam_reg = uowMail.FindObject(Of tMailing)(CriteriaOperator.Parse("lower(CisloMailingu)=? and  TypEmailingu = ?", LCase(cc_reg.Trim), EnumTypMailingu.Registracny))
+						najdeneZoznam_reg = uowMail.FindObject(Of tMailing)(CriteriaOperator.Parse("lower(CisloMailingu)=? and  TypEmailingu = ?", LCase(cc_reg.Trim), EnumTypMailingu.Registračné))
 						' A mailing with no TypEmailingu counts as a newsletter; both lookups
 						' ignore case.
 						najdeneZoznam = uowMail.FindObject(Of tMailing)(CriteriaOperator.Parse("lower(CisloMailingu)=? and  (TypEmailingu = ? or TypEmailingu is null)", LCase(cc.Trim), EnumTypMailingu.Newsletter))
@@ -144,7 +144,7 @@ Public Class ImportHistorieMailovEcosun : Inherits ImportHistorieMailovZ
 
 		Dim copy = New CopyXPOHelper(EditUnitOfWork, EditUnitOfWork)
 		Dim uspesnakopia As tMailing = copy.Copy(Of tMailing)(koho)
-		uspesnakopia.TypEmailingu = EnumTypMailingu.Registracny
+		uspesnakopia.TypEmailingu = EnumTypMailingu.Registračné
 		' The name is taken from najdeneZoznam, not koho; the only call passes najdeneZoznam,
 		' giving for example "123 REG", which matches the lookup above.
 		uspesnakopia.CisloMailingu = najdeneZoznam.CisloMailingu & " REG"

@@ -393,11 +393,11 @@ Public Class ImportWinVfp
             ' The status is picked by priority: interrupted, then any error, then any warning
             ' (ImOK), and only then OK.
             If Prerusene Then
-                SetButtonStatus(eImportVfpStav.Prerusený, LogovySubor)
+                SetButtonStatus(eImportVfpStav.Prerusene, LogovySubor)
             ElseIf vfp.BolaChybaNejaka > 0 Then
                 SetButtonStatus(eImportVfpStav.Chyba, LogovySubor)
             ElseIf vfp.BoloVarovanie > 0 Then
-                SetButtonStatus(eImportVfpStav.ImOK, LogovySubor)
+                SetButtonStatus(eImportVfpStav.OK, LogovySubor)
             Else
                 SetButtonStatus(eImportVfpStav.OK, LogovySubor)
             End If

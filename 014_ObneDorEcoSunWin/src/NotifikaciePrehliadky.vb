@@ -174,9 +174,9 @@ Public Class NotifikaciePrehliadky : Inherits SunTimerWithBackGroundWorker : Imp
             udop = CType(STlak, enumUdajePrehliadky)
             Select Case udop
               Case enumUdajePrehliadky.Prehliadka : StrZariadenia += "Prehliadka"
-              Case enumUdajePrehliadky.DruhVtz : If prehliadenyVtz IsNot Nothing Then StrZariadenia += prehliadenyVtz.DruhVtz.ToString()
-              Case enumUdajePrehliadky.DruhPrehliadky : If lDefinPreh IsNot Nothing AndAlso lDefinPreh.Nazov IsNot Nothing Then StrZariadenia += lDefinPreh.Nazov.Trim
-              Case enumUdajePrehliadky.VykonavatelPrehliadky : If lVykonavatel IsNot Nothing AndAlso lVykonavatel.Vykonavatel IsNot Nothing Then StrZariadenia += lVykonavatel.Vykonavatel.Trim
+              Case enumUdajePrehliadky.Druh_VTZ : If prehliadenyVtz IsNot Nothing Then StrZariadenia += prehliadenyVtz.DruhVtz.ToString()
+              Case enumUdajePrehliadky.Druh_prehliadky : If lDefinPreh IsNot Nothing AndAlso lDefinPreh.Nazov IsNot Nothing Then StrZariadenia += lDefinPreh.Nazov.Trim
+              Case enumUdajePrehliadky.Vykonávateľ_prehliadky : If lVykonavatel IsNot Nothing AndAlso lVykonavatel.Vykonavatel IsNot Nothing Then StrZariadenia += lVykonavatel.Vykonavatel.Trim
               Case enumUdajePrehliadky.EvidencneCisloVtz : If prehliadenyVtz IsNot Nothing Then StrZariadenia += prehliadenyVtz.EvidencneCislo
               Case enumUdajePrehliadky.NazovVtz : If prehliadenyVtz IsNot Nothing Then StrZariadenia += prehliadenyVtz.Nazov
               Case enumUdajePrehliadky.Prevadzka : If prehliadenyVtz IsNot Nothing AndAlso prehliadenyVtz.Organizacia IsNot Nothing Then StrZariadenia += prehliadenyVtz.Organizacia.Nazov
@@ -184,7 +184,7 @@ Public Class NotifikaciePrehliadky : Inherits SunTimerWithBackGroundWorker : Imp
             ' A separator follows every slot that is not Nic, except the sixth, even if that slot
             ' added no text. With slots 1 and 2 set and separator "-", the result is
             ' "Prehliadka-name-".
-            If udop <> enumUdajePrehliadky.Nic AndAlso i <> 6 Then
+            If udop <> enumUdajePrehliadky.Nič AndAlso i <> 6 Then
               StrZariadenia += CType(prehliadenyVtz.oAplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VtzOddelovacUdajov
             End If
           End If

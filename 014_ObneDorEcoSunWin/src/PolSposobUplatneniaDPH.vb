@@ -39,11 +39,11 @@ Public Class PolSposobUplatneniaDPH
                         If itm.PlnenieDph.TypDph = Data.eDphTyp.DphTuz Then
                             col.Add(itm.PlnenieDph)
                         End If
-                    Case Data.eDphTyp.DphZakladna
+                    Case Data.eDphTyp.Základná
                         If itm.PlnenieDph.TypDph = Data.eDphTyp1.DphZakladna Then
                             col.Add(itm.PlnenieDph)
                         End If
-                    Case Data.eDphTyp.DphZnizena
+                    Case Data.eDphTyp.Znížená
                         If itm.PlnenieDph.TypDph = Data.eDphTyp1.DphZakladna Then
                             col.Add(itm.PlnenieDph)
                         End If
@@ -55,9 +55,9 @@ Public Class PolSposobUplatneniaDPH
                 ' Cash document direction maps onto supply direction. PrijemVydaj maps to Ziadne,
                 ' and any other value leaves PV at the enum default.
                 Select Case DirectCast(lookup.EditObject, Data.tPokladnicnyDokladPol).PokladnaDoklad.PV
-                    Case Data.ePoklPohyb.Prijem
+                    Case Data.ePoklPohyb.Príjem
                         PV = Data.eDphPV.Prijem
-                    Case Data.ePoklPohyb.Vydaj
+                    Case Data.ePoklPohyb.Výdaj
                         PV = Data.eDphPV.Vydaj
                     Case Data.ePoklPohyb.PrijemVydaj
                         PV = Data.eDphPV.Ziadne
@@ -68,9 +68,9 @@ Public Class PolSposobUplatneniaDPH
             ElseIf TypeOf lookup.EditObject Is Data.tPenaznyDennik Then
                 Dim PV As Data.eDphPV
                 Select Case DirectCast(lookup.EditObject, Data.tPenaznyDennik).DennikDoklad.PV
-                    Case Data.ePoklPohyb.Prijem
+                    Case Data.ePoklPohyb.Príjem
                         PV = Data.eDphPV.Prijem
-                    Case Data.ePoklPohyb.Vydaj
+                    Case Data.ePoklPohyb.Výdaj
                         PV = Data.eDphPV.Vydaj
                     Case Data.ePoklPohyb.PrijemVydaj
                         PV = Data.eDphPV.Ziadne

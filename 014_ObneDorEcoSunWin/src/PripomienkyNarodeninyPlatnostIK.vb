@@ -52,7 +52,7 @@ Public Class PripomienkyNarodeninyPlatnostIK
             For Each iOsoba As tOsoba In Ludia
                 Vystupy = New tVystupNarodeniny(pUow)
                 Vystupy.Osoba = iOsoba
-                Vystupy.Typ = eTypPripomienky.Platnost
+                Vystupy.Typ = eTypPripomienky.PlatnostIK
                 ' Negative means already expired. An expiry three days ago gives -3.
                 Vystupy.Dni = Convert.ToInt32((iOsoba.PlatnostIK - Now.Date).TotalDays)
                 Vystup.Add(Vystupy)

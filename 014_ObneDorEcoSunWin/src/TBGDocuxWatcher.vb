@@ -651,17 +651,17 @@ Public Class TBGDocuxWatcher
                         End If
 
                         If SumaBezDPHNulova <> 0 And Fw.Base.ExtensionsString.IsNotEmpty(NeskladovaPolozkaNulova) Then
-                            oDphSadzba = oUOW.Query(Of Data.tDphSadzba).Where(Function(d) d.TypDph = Data.eDphTyp.NULOVY_DPH And d.PlatnostDo > CType(oFinDokl, Data.tDokladFenrevelShop).Datum).Select(Function(d) d).FirstOrDefault
+                            oDphSadzba = oUOW.Query(Of Data.tDphSadzba).Where(Function(d) d.TypDph = Data.eDphTyp.Nulová And d.PlatnostDo > CType(oFinDokl, Data.tDokladFenrevelShop).Datum).Select(Function(d) d).FirstOrDefault
                             oPolozka = PridajPolozku(NazovDodavatela, NeskladovaPolozkaNulova, SumaBezDPHNulova, oFinDokl, oUOW, oDphSadzba, KodSkladu)
                         End If
 
                         If SumaBezDPHZakladna <> 0 And Fw.Base.ExtensionsString.IsNotEmpty(NeskladovaPolozkaZakladna) Then
-                            oDphSadzba = DajSadzbuDPH(PercentoDph20Zakladna, Data.eDphTyp.ZAKLADNY_DPH, oFinDokl, oUOW)
+                            oDphSadzba = DajSadzbuDPH(PercentoDph20Zakladna, Data.eDphTyp.Základná, oFinDokl, oUOW)
                             oPolozka = PridajPolozku(NazovDodavatela, NeskladovaPolozkaZakladna, SumaBezDPHZakladna, oFinDokl, oUOW, oDphSadzba, KodSkladu)
                         End If
 
                         If SumaBezDPHZnizena <> 0 And Fw.Base.ExtensionsString.IsNotEmpty(NeskladovaPolozkaZnizena) Then
-                            oDphSadzba = DajSadzbuDPH(PercentoDph10Znizena, Data.eDphTyp.ZNIZENY_DPH, oFinDokl, oUOW)
+                            oDphSadzba = DajSadzbuDPH(PercentoDph10Znizena, Data.eDphTyp.Znížená, oFinDokl, oUOW)
                             oPolozka = PridajPolozku(NazovDodavatela, NeskladovaPolozkaZnizena, SumaBezDPHZnizena, oFinDokl, oUOW, oDphSadzba, KodSkladu)
                         End If
 
@@ -669,7 +669,7 @@ Public Class TBGDocuxWatcher
                             ' The second reduced band also uses ZNIZENY_DPH and differs only by
                             ' percent. When that percent has no rate, DajSadzbuDPH may return the
                             ' same rate as the first reduced band.
-                            oDphSadzba = DajSadzbuDPH(PercentoDph5Znizena2, Data.eDphTyp.ZNIZENY_DPH, oFinDokl, oUOW)
+                            oDphSadzba = DajSadzbuDPH(PercentoDph5Znizena2, Data.eDphTyp.Znížená, oFinDokl, oUOW)
                             oPolozka = PridajPolozku(NazovDodavatela, NeskladovaPolozkaZnizena2, SumaBezDPHZnizena2, oFinDokl, oUOW, oDphSadzba, KodSkladu)
                         End If
                     End If

@@ -139,7 +139,7 @@ Partial Public Class TerminalEanAndroidDorraTix
             Select Case vAlgoritmusVPP
                 Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.Cena_s_DPH
                     pPolozka.CenaDph = pRiadok.VolitelnePolePolozka1.ToDecimal
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.Cena_bez_DPH
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.CenaBezDPH
                     pPolozka.CenaBezDph = pRiadok.VolitelnePolePolozka1.ToDecimal
                 Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.Sarza
                     Me.SpracujPolozkaVPSarza(pPolozka, pRiadok.VolitelnePolePolozka1, pMnozstvo)
@@ -158,7 +158,7 @@ Partial Public Class TerminalEanAndroidDorraTix
             Select Case vAlgoritmusVPP
                 Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.Cena_s_DPH
                     pPolozka.CenaDph = pRiadok.VolitelnePolePolozka2.ToDecimal
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.Cena_bez_DPH
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.CenaBezDPH
                     pPolozka.CenaBezDph = pRiadok.VolitelnePolePolozka2.ToDecimal
                 Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.Sarza
                     Me.SpracujPolozkaVPSarza(pPolozka, pRiadok.VolitelnePolePolozka2, pMnozstvo)
@@ -177,7 +177,7 @@ Partial Public Class TerminalEanAndroidDorraTix
             Select Case vAlgoritmusVPP
                 Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.Cena_s_DPH
                     pPolozka.CenaDph = pRiadok.VolitelnePolePolozka3.ToDecimal
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.Cena_bez_DPH
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.CenaBezDPH
                     pPolozka.CenaBezDph = pRiadok.VolitelnePolePolozka3.ToDecimal
                 Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.Sarza
                     Me.SpracujPolozkaVPSarza(pPolozka, pRiadok.VolitelnePolePolozka3, pMnozstvo)

@@ -35,9 +35,9 @@ Public Class VyberJuPVHelper
     If CType(lToolbarComboItem, PVItem).Kluc = 0 Then
       CriteriaVyber = Nothing
     Else If CType(lToolbarComboItem, PVItem).Kluc = 1 Then
-      CriteriaVyber = CriteriaOperator.Parse(criteria, ePoklPohyb.Prijem)
+      CriteriaVyber = CriteriaOperator.Parse(criteria, ePoklPohyb.Príjem)
     Else If CType(lToolbarComboItem, PVItem).Kluc = 2 Then
-      CriteriaVyber = CriteriaOperator.Parse(criteria, ePoklPohyb.Vydaj)
+      CriteriaVyber = CriteriaOperator.Parse(criteria, ePoklPohyb.Výdaj)
     End If
   End Sub
 

@@ -27,31 +27,31 @@ Public Class VyberTypZavazkuHelper
       Case eTypZavazku.PohladavkyFVIne 'eTyp pre VyberTypZavazkov
         CriteriaVyber = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(
                     "{0}.{1} =? OR 
-                    {2}.{3} =?", "Saldo", "Typ", "Saldo", "Typ"), eTypNorritec.Pohladavka, eTypNorritec.Predfaktura)
+                    {2}.{3} =?", "Saldo", "Typ", "Saldo", "Typ"), eTypNorritec.Pohľadávky, eTypNorritec.PredfaktúryPohľadávky)
 
       Case eTypZavazku.PohladavkyZFaktur
         CriteriaVyber = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(
-                    "{0}.{1} = ?", "Saldo", "Typ"), eTypNorritec.Pohladavka)
+                    "{0}.{1} = ?", "Saldo", "Typ"), eTypNorritec.Pohľadávky)
 
       Case eTypZavazku.Dobropisy
         CriteriaVyber = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(
                     "({0}.{1} =? OR 
                     {2}.{3} =?) AND {4}.{5} = ?",
-                    "Saldo", "Typ", "Saldo", "Typ", "Saldo", "Dobropis"), eTypNorritec.Pohladavka, eTypNorritec.Predfaktura, True)
+                    "Saldo", "Typ", "Saldo", "Typ", "Saldo", "Dobropis"), eTypNorritec.Pohľadávky, eTypNorritec.PredfaktúryPohľadávky, True)
 
       Case eTypZavazku.Zavazok
         CriteriaVyber = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(
                    "{0}.{1} = ? OR 
                     {2}.{3} = ? AND 
                     {4}.{5} = ?", "Saldo", "Typ", "Saldo", "Typ", "Saldo", "Nevyrovnane"),
-                    eTypNorritec.Zavazok, eTypNorritec.PredfakturaZavazok, True)
+                    eTypNorritec.Záväzky, eTypNorritec.PredfaktúryZáväzky, True)
 
       Case eTypZavazku.ZavazokDopropisy
         CriteriaVyber = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(
                     "({0}.{1} = ? OR 
                     {2}.{3} = ? ) AND
                     {4}.{5} = ?", "Saldo", "Typ", "Saldo", "Typ", "Saldo", "Dobropis"),
-                    eTypNorritec.Zavazok, eTypNorritec.PredfakturaZavazok, True)
+                    eTypNorritec.Záväzky, eTypNorritec.PredfaktúryZáväzky, True)
 
       ' The IsNull branch keeps rows whose U is null, because a comparison with null is not true
       ' and "<> ?" alone would drop them.
@@ -63,7 +63,7 @@ Public Class VyberTypZavazkuHelper
                 ({6}.{7} <> ? OR 
                 IsNull({8}.{9}))", "Saldo", "Typ", "Saldo", "Typ", "Saldo", "Dobropis",
                                "Saldo", "U", "Saldo", "U"),
-                              eTypNorritec.Zavazok, eTypNorritec.PredfakturaZavazok, False, "+")
+                              eTypNorritec.Záväzky, eTypNorritec.PredfaktúryZáväzky, False, "+")
       ' Keys with no own Case (2, -1, -2) are compared with Saldo.Typ as they stand, so those enum
       ' values double as eTypNorritec values.
       Case Else

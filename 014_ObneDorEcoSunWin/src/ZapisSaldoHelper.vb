@@ -87,7 +87,7 @@ Public Class ZapisSaldoHelper
         If DokladPol.Uhrada IsNot Nothing Then Exit Sub
 
         VyhladajSaldoAutomaticky(DokladPol.VS, vyhladajZhodu)
-        If vyhladajZhodu = eSaldoParovanieZhoda.ZhodaVSIdOrganizacie Then
+        If vyhladajZhodu = eSaldoParovanieZhoda.VsOrganizacia Then
             If Saldo Is Nothing AndAlso DokladPol.Organizacia IsNot Nothing AndAlso DokladPol.Organizacia.IdOrganizacie.StartsWith("0") Then
                 VyhladajSaldoAutomaticky(DokladPol.Organizacia.IdOrganizacie.TrimStart("0"c), vyhladajZhodu)
             End If
@@ -136,7 +136,7 @@ Public Class ZapisSaldoHelper
                 If String.IsNullOrWhiteSpace(pp.VS) Then Continue For
                 ' In organization-id mode, a line whose organization has a blank id is skipped,
                 ' while a line with no organization is still attempted.
-                If zhoda = eSaldoParovanieZhoda.ZhodaVSIdOrganizacie AndAlso pp.Organizacia IsNot Nothing AndAlso String.IsNullOrWhiteSpace(pp.Organizacia.IdOrganizacie) Then Continue For
+                If zhoda = eSaldoParovanieZhoda.VsOrganizacia AndAlso pp.Organizacia IsNot Nothing AndAlso String.IsNullOrWhiteSpace(pp.Organizacia.IdOrganizacie) Then Continue For
 
                 priebeh?.Invoke(pp, pocitadlo)
 
@@ -163,7 +163,7 @@ Public Class ZapisSaldoHelper
     End Sub
 
     Public Sub UrobAleboZobrazSaldo()
-        If DokladPol.TypNorritec = eSaldoPolTyp.Uhrada Then
+        If DokladPol.TypNorritec = eSaldoPolTyp.Úhrada Then
             UrobAleboZobrazUhradu()
         ElseIf DokladPol.TypNorritec = eSaldoPolTyp.Predpis Then
             UrobAleboZobrazPredpis()
@@ -233,7 +233,7 @@ Public Class ZapisSaldoHelper
             isDennik = True
         End If
         Dim pokladnicnyDokladPol As tPokladnicnyDokladPol = TryCast(DokladPol, tPokladnicnyDokladPol)
-        If pokladnicnyDokladPol IsNot Nothing AndAlso pokladnicnyDokladPol.PokladnaDoklad.PV = ePoklPohyb.vydavok Then znamienko = -1
+        If pokladnicnyDokladPol IsNot Nothing AndAlso pokladnicnyDokladPol.PokladnaDoklad.PV = ePoklPohyb.Výdaj Then znamienko = -1
         Dim ciastka As Decimal = Saldo.RucneZadanaCiastkaZnamienko(isDennik) * znamienko
 
         'Zapis do doklad 
@@ -268,7 +268,7 @@ Public Class ZapisSaldoHelper
             End If
         End If
 
-        Dim zhoda As eSaldoParovanieZhoda = eSaldoParovanieZhoda.ZadanyManualne
+        Dim zhoda As eSaldoParovanieZhoda = eSaldoParovanieZhoda.Ručne
         ' If the first saldo takes the whole original amount, the split changed nothing and the
         ' match is recorded as NeznamaZhoda. Otherwise it is recorded as ZadanyManualne.
         If DokladPol.CiastkaPredRozdel = DokladPol.Ciastka Then
@@ -316,7 +316,7 @@ Public Class ZapisSaldoHelper
                 ' The saldo is reloaded by key into the line's unit of work, because selected
                 ' norritec may belong to the grid's session.
                 helper.Saldo = DokladPol.Uow.GetObjectByKey(Of tSaldo)(s.Oid)
-                helper.UrobSaldoPreRozdel(eSaldoParovanieZhoda.ZadanyManualne)
+                helper.UrobSaldoPreRozdel(eSaldoParovanieZhoda.Ručne)
 
                 sumRozdelene += ciastkaPodSaldo
             Next
@@ -388,10 +388,10 @@ Public Class ZapisSaldoHelper
         Saldo.Tabulka = DokladPol.GetType().ToString()
         Saldo.Predpis = DokladPol.CiastkaAbs
         Saldo.CmPredpis = DokladPol.CiastkaCMAbs
-        If DokladPol.TypPlatby = eTypPlatbySaldo.Prijem Then
-            Saldo.Agenda = eSaldoAgenda.OstatneZavazky
+        If DokladPol.TypPlatby = eTypPlatbySaldo.Príjem Then
+            Saldo.Agenda = eSaldoAgenda.InéZaväzky
         Else
-            Saldo.Agenda = eSaldoAgenda.OstatnePohladavky
+            Saldo.Agenda = eSaldoAgenda.InéPohľadávky
         End If
         If Saldo.CmPredpis <> Nothing Then Saldo.CudziaMena = True
     End Sub
@@ -407,7 +407,7 @@ Public Class ZapisSaldoHelper
         Uhrada = New tSaldoPol(DokladPol.Uow)
         'pre penaznyDennik nove ID uhrady
         If TypeOf DokladPol Is tPenaznyDennik Then Uhrada.Oid = Guid.NewGuid()
-        Uhrada.Typ = eSaldoPolTyp.Uhrada
+        Uhrada.Typ = eSaldoPolTyp.Úhrada
         Uhrada.ZauctUhr = True
         Uhrada.UctovaneInde = True
 
@@ -496,8 +496,8 @@ Public Class ZapisSaldoHelper
     Private Function OpacnaPlatba() As Boolean
         Dim vysledok As Boolean
         'Pozor vsahovat tu zavorky lebo Vsemam Inak to vyjde ze to je opacna platba.
-        vysledok = ((Saldo.Typ = eTypNorritec.PohladavkaPretok Or Saldo.Typ = eTypNorritec.ZavazokPretok) And DokladPol.TypPlatby = eTypPlatbySaldo.Vydavok) _
-                    Or ((Saldo.Typ = eTypNorritec.Pohladavka Or Saldo.Typ = eTypNorritec.Zavazok) And DokladPol.TypPlatby = eTypPlatbySaldo.Prijem)
+        vysledok = ((Saldo.Typ = eTypNorritec.PohladavkaPretok Or Saldo.Typ = eTypNorritec.ZavazokPretok) And DokladPol.TypPlatby = eTypPlatbySaldo.Výdaj) _
+                    Or ((Saldo.Typ = eTypNorritec.Pohľadávky Or Saldo.Typ = eTypNorritec.Záväzky) And DokladPol.TypPlatby = eTypPlatbySaldo.Príjem)
         Return vysledok
     End Function
     Private Sub DoplnDokladPolPredpis()
@@ -538,7 +538,7 @@ Public Class ZapisSaldoHelper
 
     Public Sub ZrusSaldo(Optional ByVal potvrdZrusenie As Boolean = True)
         Dim zrusenaPolozka As Boolean = False
-        If DokladPol.TypNorritec = eSaldoPolTyp.Uhrada Then
+        If DokladPol.TypNorritec = eSaldoPolTyp.Úhrada Then
             'pre urcite typy (najma blok, ale aj inde) zrusime rucne ucet sintetika... u analytiky to ide aj tak stracat
             zrusenaPolozka = ZrusUhradu(potvrdZrusenie)
         ElseIf DokladPol.TypNorritec = eSaldoPolTyp.Predpis Then
@@ -609,7 +609,7 @@ Public Class ZapisSaldoHelper
         'Prve zadanie urci poradie dalsie zadanie zhoda dalej sa uz nemeni
         If vyhladajZhodu = Nothing Then
             Dim critVsOrganizacia = CriteriaOperator.And(operand, CriteriaOperator.Parse($"{NameOf(tSaldo.VarSymbol)} = ? and {NameOf(tSaldo.Organizacia)}=?", vs, DokladPol.Organizacia))
-            Zhoda = eSaldoParovanieZhoda.Vs_organizacia
+            Zhoda = eSaldoParovanieZhoda.VsOrganizacia
             Saldo = NajdiSaldo(critVsOrganizacia)
             If Saldo Is Nothing Then
                 Dim critVsRozdiel = CriteriaOperator.And(operand, CriteriaOperator.Parse($"{NameOf(tSaldo.VarSymbol)} = ? and {NameOf(tSaldo.Rozdiel)}=?", vs, DokladPol.CiastkaAbs))
@@ -642,7 +642,7 @@ Public Class ZapisSaldoHelper
             Dim z As CriteriaOperator = Nothing
             If vyhladajZhodu = eSaldoParovanieZhoda.Vs_rozdiel Then
                 z = CriteriaOperator.And(operand, CriteriaOperator.Parse($"{NameOf(tSaldo.VarSymbol)} = ? and {NameOf(tSaldo.Rozdiel)} = ?", vs, DokladPol.CiastkaAbs))
-            ElseIf vyhladajZhodu = eSaldoParovanieZhoda.ZhodaVSIdOrganizacie Then
+            ElseIf vyhladajZhodu = eSaldoParovanieZhoda.VsOrganizacia Then
                 z = CriteriaOperator.And(operand, CriteriaOperator.Parse($"StartsWith({NameOf(tSaldo.Organizacia)}.{NameOf(tOrganizacia.IdOrganizacie)},?) and {NameOf(tSaldo.Rozdiel)} = ?", vs, DokladPol.CiastkaAbs))
             End If
             If z IsNot Nothing Then
@@ -722,10 +722,10 @@ Public Class ZapisSaldoHelper
         If xpc.Count = 1 Then
             Return xpc.Object(0)
         ElseIf xpc.Count = 0 Then
-            Zhoda = eSaldoParovanieZhoda.ZiadnaZhoda
+            Zhoda = eSaldoParovanieZhoda.Žiadna
             Return Nothing
         Else
-            Zhoda = eSaldoParovanieZhoda.ViacZhod
+            Zhoda = eSaldoParovanieZhoda.ViacZaznamov
             Return Nothing
         End If
     End Function
@@ -872,14 +872,14 @@ Public Class ZapisSaldoHelper
                 If DokladPol.Ucet?.Syntetika.Ucet = "311" Then
                     Saldo.Agenda = eSaldoAgenda.Odberatelia
                 Else
-                    Saldo.Agenda = eSaldoAgenda.OstatnePohladavky
+                    Saldo.Agenda = eSaldoAgenda.InéPohľadávky
                 End If
             End If
             If DokladPol.Ucet?.Typ = eTypUctu.ucetDal AndAlso CType(DokladPol, tDennik).Dal <> Nothing Then
                 If DokladPol.Ucet?.Syntetika.Ucet = "321" Then
                     Saldo.Agenda = eSaldoAgenda.Dodavatelia
                 Else
-                    Saldo.Agenda = eSaldoAgenda.OstatneZavazky
+                    Saldo.Agenda = eSaldoAgenda.InéZaväzky
                 End If
             End If
         End If
@@ -929,7 +929,7 @@ Public Class ZapisSaldoHelper
             End If
         Else
             btnZapisatSaldoPol.Enabled = True
-            If DokladPol.TypNorritec = eSaldoPolTyp.Uhrada Then
+            If DokladPol.TypNorritec = eSaldoPolTyp.Úhrada Then
                 If DokladPol.Uhrada IsNot Nothing Then
                     btnZapisatSaldoPol.Text = "Zobraziť úhradu"
                 Else
@@ -1075,7 +1075,7 @@ Public Class ZapisSaldoHelper
             Return pp.Ciastka
         Else
             'Pri incasnom prikaz kladny diagram (opacne znamienko pre pohladavku a zavazok)
-            Return If(pp.PrikazHlavicka.InkasnyPrikaz And (pp.Saldo.Typ = eTypNorritec.Pohladavka Or pp.Saldo.Typ = eTypNorritec.Zavazok), pp.Ciastka * -1, pp.Ciastka)
+            Return If(pp.PrikazHlavicka.InkasnyPrikaz And (pp.Saldo.Typ = eTypNorritec.Pohľadávky Or pp.Saldo.Typ = eTypNorritec.Záväzky), pp.Ciastka * -1, pp.Ciastka)
         End If
     End Function
 

@@ -94,7 +94,7 @@ Namespace Global.ObneDor.SelneRix.Win
                 Else
                     bolJuzPoslane = True
                     Dim wfsStav As eWfsStav = SchvalovanieHelper.Wfs.Stav
-                    If wfsStav = eWfsStav.Zamietnute And Not SchvalovanieHelper.ADE.SpolocneAppData.RALRAREX Then
+                    If wfsStav = eWfsStav.Zamietnuté And Not SchvalovanieHelper.ADE.SpolocneAppData.RALRAREX Then
                         'pri dokladoch prichadzajucich z FENREVEL bude schvalovanie resetovane (zreto nove schvalovanie) v ADEO (lenoch)
                         If (Info.Yn("Doklad bol zamietnutý. Chcete ho poslať znova na schválenie?")) Then
                             'pretoze doklad bol zamietnuty - netreba povazovat vazbu na wfs. Pri dalsom poslani na schvalenie sa vytvori novy.
