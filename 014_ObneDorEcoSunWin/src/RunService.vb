@@ -66,7 +66,7 @@ Public Class RunService
             NotifikacieCpSrv.PosliNotifikacieCP()
         Catch ex As Exception
             status = String.Format("ERR: {0}", ex.Message)
-            GlobalDataError.WriteErrorLog(ex, String.Format("OASservices {0}, Notifikácie cenových ponúk", AplikaciaData.Verzia.Projekt))
+            GlobalDataError.WriteErrorLog(ex, String.Format("OASservices {0}, Notifikácie cenových ponúk", AplikaciaData.Verzia.Projekt), lappdata)
         Finally
             ' OdpovedString is never filled here, so no progress block is written.
             StopLogWriter(status, OdpovedString)
@@ -94,7 +94,7 @@ Public Class RunService
             uPanelGridMailingZoznam.SendMailingMailWithStart(2, lappdata, OdpovedString)
         Catch ex As Exception
             status = String.Format("ERR: {0}", ex.Message)
-            GlobalDataError.WriteErrorLog(ex, String.Format("CRMservices {0}, NacitajObratPohladavkyOasis", AplikaciaData.Verzia.Projekt))
+            GlobalDataError.WriteErrorLog(ex, String.Format("CRMservices {0}, NacitajObratPohladavkyOasis", AplikaciaData.Verzia.Projekt), lappdata)
         Finally
 
             ' When OdpovedString is not empty after the call, StopLogWriter adds it as a
@@ -198,7 +198,7 @@ Public Class RunService
             WriteLogWriter(String.Empty, fz.LogPriebehu)
         Catch ex As Exception
             status = String.Format("ERR: {0}", ex.Message)
-            GlobalDataError.WriteErrorLog(ex, "ZALOHA")
+            GlobalDataError.WriteErrorLog(ex, "ZALOHA", lappdata)
         Finally
             StopLogWriter(status, String.Empty)
         End Try
@@ -229,7 +229,7 @@ Public Class RunService
             ImportPohladavok.NacitajObratPohladavkyOasis()
         Catch ex As Exception
             status = String.Format("ERR: {0}", ex.Message)
-            GlobalDataError.WriteErrorLog(ex, String.Format("CRMservices {0}, NacitajObratPohladavkyOasis", AplikaciaData.Verzia.Projekt))
+            GlobalDataError.WriteErrorLog(ex, String.Format("CRMservices {0}, NacitajObratPohladavkyOasis", AplikaciaData.Verzia.Projekt), lappdata)
         Finally
 
             StopLogWriter(status, String.Empty)
@@ -253,7 +253,7 @@ Public Class RunService
             ImportBSSc.ImportVsetkoDomus()
         Catch ex As Exception
             status = String.Format("ERR: {0}", ex.Message)
-            GlobalDataError.WriteErrorLog(ex, String.Format("CRMservices {0}, RunRALRAREXImp", AplikaciaData.Verzia.Projekt))
+            GlobalDataError.WriteErrorLog(ex, String.Format("CRMservices {0}, RunRALRAREXImp", AplikaciaData.Verzia.Projekt), lappdata)
         Finally
 
             StopLogWriter(status, String.Empty)
@@ -310,7 +310,7 @@ Public Class RunService
             edScch.VytvorXLSPreSumarnyMail(lappdata)
         Catch ex As Exception
             status = String.Format("ERR: {0}", ex.Message)
-            GlobalDataError.WriteErrorLog(ex, String.Format("CRMservices {0}, RunCCSumarnyMail", AplikaciaData.Verzia.Projekt))
+            GlobalDataError.WriteErrorLog(ex, String.Format("CRMservices {0}, RunCCSumarnyMail", AplikaciaData.Verzia.Projekt), lappdata)
         Finally
 
             StopLogWriter(status, String.Empty)
@@ -388,7 +388,7 @@ Public Class RunService
             MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(ADE.odkazAplikaciaWin, 27, MostikP)
         Catch ex As Exception
             status = String.Format("ERR: {0}", ex.Message)
-            GlobalDataError.WriteErrorLog(ex, "Prepočet skladových kariet")
+            GlobalDataError.WriteErrorLog(ex, "Prepočet skladových kariet", ADE)
         Finally
             StopLogWriter(status, String.Empty)
         End Try
@@ -423,7 +423,7 @@ Public Class RunService
 
             Catch ex As Exception
                 status = String.Format("ERR: {0}", ex.Message)
-                GlobalDataError.WriteErrorLog(ex, "Prepočet obratu a zľavy")
+                GlobalDataError.WriteErrorLog(ex, "Prepočet obratu a zľavy", ADE)
             Finally
                 log.ReportInfo($"Koniec prepočtu:{Now} " & status)
             End Try
@@ -622,7 +622,7 @@ Public Class RunService
             sLogovanie.WriteLine($"{Now} | Precenenie cenovej hladiny 2 úspešné.")
         Catch ex As Exception
             status = String.Format("ERR: {0}", ex.Message)
-            GlobalDataError.WriteErrorLog(ex, aNazovLogRutiny)
+            GlobalDataError.WriteErrorLog(ex, aNazovLogRutiny, ADE)
             sLogovanie.WriteLine($"{Now} | Chyba pri precenení cenovej hladiny 2 cez príkazový riadok.")
         Finally
 
@@ -1045,7 +1045,7 @@ Public Class RunService
                                     Dim odoslane As Boolean = False
                                     If odoslatFakturu Then
                                         Try
-                                            odoslane = MailyEcoSun.PosliNaPozadi(emailAdresa, "", emailodoslatvlastnuFA, predmet, predmetDef, formattela, eMailySposobOdoslania.Mailom, attachesCollect)
+                                            odoslane = MailyEcoSun.PosliNaPozadi(emailAdresa, "", emailodoslatvlastnuFA, predmet, predmetDef, formattela, eMailySposobOdoslania.Mailom, attachesCollect).Uspech
                                         Catch ex As Exception
                                             Dim chybovaSprava = $"ERROR pri odosielaní FA {fa.CisloFa} - {ex.Message} {vbCrLf}"
                                             ZapisLog($"{Now} | {chybovaSprava} {ex.StackTrace}", "")
@@ -1189,7 +1189,7 @@ Public Class RunService
                 ZapisLog($"{Now} | sprava={vbCrLf}{aTeloSumarMailu}", "")
                 ' Sent even when the job ended early or failed; an exception here sets status
                 ' to ERROR and goes to the detail log.
-                Dim Odoslane As Boolean = MailyEcoSun.PosliNaPozadi(emailSumar, "", "", aPredmetSumarMailu, aTeloSumarMailu, eMailyFormatTela.Plain, eMailySposobOdoslania.Mailom, New FileInfo() {})
+                Dim Odoslane As Boolean = MailyEcoSun.PosliNaPozadi(emailSumar, "", "", aPredmetSumarMailu, aTeloSumarMailu, eMailyFormatTela.Plain, eMailySposobOdoslania.Mailom, New FileInfo() {}).Uspech
                 ZapisLog($"{Now} | odoslanie zhrnutia: odoslane={Odoslane}; mail={emailSumar}", "")
             Catch ex As Exception
                 status = String.Format("ERROR: {0}", ex.Message)

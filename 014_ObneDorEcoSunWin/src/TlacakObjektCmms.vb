@@ -27,18 +27,18 @@ Public Class TlacakObjektCmms
         ' uPanelGridZariadenieCMMS. A subclass does not match, and a missing panel gives
         ' Nothing, which fails the test.
         If Panel?.GetType.Equals(GetType(uPanelGridZariadenieCMMS)) Then
-            pridajRiadok("Zariadenie CMMS", String.Empty, 58100, 1, GetType(TlacakBaseEmpty), GetType(TlacakBaseEmpty), Nothing, GetType(uPanelGridZariadenieCMMS), isRadenieRozhodujuce:=False, RozbalitUroven:=1)
-            pridajRiadok("CMMS Zariadenia a úkony", String.Empty, 58101, 58100, GetType(TlacakCmms1), GetType(TlacakEcoSunZGridu), lbezParam, GetType(uPanelGridZariadenieCMMS), isRadenieRozhodujuce:=False, RozbalitUroven:=2)
-            pridajRiadok("Štítky zariadení", String.Empty, 58200, 1, GetType(TlacakBaseEmpty), GetType(TlacakBaseEmpty), Nothing, GetType(uPanelGridZariadenieCMMS), isRadenieRozhodujuce:=False, RozbalitUroven:=1)
-            pridajRiadok("Štítky zariadení 38 x 25", String.Empty, 58201, 58200, GetType(TlacakCmms1), GetType(TlacakEcoSunZGridu), lbezParam, GetType(uPanelGridZariadenieCMMS), isRadenieRozhodujuce:=False, RozbalitUroven:=2)
-            pridajRiadok("Štítky zariadení 51 x 30", String.Empty, 58202, 58200, GetType(TlacakCmms1), GetType(TlacakEcoSunZGridu), lbezParam, GetType(uPanelGridZariadenieCMMS), isRadenieRozhodujuce:=False, RozbalitUroven:=2)
+            pridajRiadok("Zariadenie CMMS", String.Empty, 58100, 1, GetType(TlacakBaseEmpty), GetType(TlacakBaseEmpty), Nothing, GetType(uPanelGridZariadenieCMMS), False, 1)
+            pridajRiadok("CMMS Zariadenia a úkony", String.Empty, 58101, 58100, GetType(TlacakCmms1), GetType(TlacakEcoSunZGridu), lbezParam, GetType(uPanelGridZariadenieCMMS), False, 2)
+            pridajRiadok("Štítky zariadení", String.Empty, 58200, 1, GetType(TlacakBaseEmpty), GetType(TlacakBaseEmpty), Nothing, GetType(uPanelGridZariadenieCMMS), False, 1)
+            pridajRiadok("Štítky zariadení 38 x 25", String.Empty, 58201, 58200, GetType(TlacakCmms1), GetType(TlacakEcoSunZGridu), lbezParam, GetType(uPanelGridZariadenieCMMS), False, 2)
+            pridajRiadok("Štítky zariadení 51 x 30", String.Empty, 58202, 58200, GetType(TlacakCmms1), GetType(TlacakEcoSunZGridu), lbezParam, GetType(uPanelGridZariadenieCMMS), False, 2)
         End If
 
-        pridajRiadok("Reporty ", String.Empty, 1, 0, GetType(TlacakBaseEmpty), GetType(TlacakBaseEmpty), Nothing, Nothing, isRadenieRozhodujuce:=False, RozbalitUroven:=1)
+        pridajRiadok("Reporty ", String.Empty, 1, 0, GetType(TlacakBaseEmpty), GetType(TlacakBaseEmpty), Nothing, Nothing, False, 1)
         ' The equipment group for organizations appears only on the uPanelGridOrganizacia
         ' panel.
         If Panel?.GetType.Equals(GetType(uPanelGridOrganizacia)) Then
-            pridajRiadok("Zariadenia", String.Empty, 58500, 1, GetType(TlacakBaseEmpty), GetType(TlacakBaseEmpty), lbezParam, GetType(uPanelGridOrganizacia), isRadenieRozhodujuce:=False, RozbalitUroven:=1)
+            pridajRiadok("Zariadenia", String.Empty, 58500, 1, GetType(TlacakBaseEmpty), GetType(TlacakBaseEmpty), lbezParam, GetType(uPanelGridOrganizacia), False, 1)
         End If
         ' The base rows are added after the module's own rows.
         MyBase.NaplnZoznam()
