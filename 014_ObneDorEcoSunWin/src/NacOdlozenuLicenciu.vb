@@ -10,6 +10,7 @@ Public Class NacOdlozenuLicenciu
     Private pomAkeMamKluce As eakyTypKlucaVyber
     Private pLicenciePlny As tLicencie
     Private pLicencieCasovy As tLicencie
+    Private oText_XML As WinLicencie
     Sub New(ByVal lAplikaciaWin As ObneDor.Fw.Win.AplikaciaWin, lText_XML As WinLicencie, lAkeMamKluce As eakyTypKlucaVyber, lLicenciePlny As tLicencie, lLicencieCasovy As tLicencie)
 
         ' This call is required by the designer.

@@ -19,6 +19,7 @@ Public Class OnlineAktivacnyKluc
     Public Property PocetDni As Integer = 14
   End Class
   Private oUdajeOnlinAK As UdajeOnlinAK
+  Private oText_XML As WinLicencie
 
 
   Public Sub New(ByVal lAplikaciaWin As AplikaciaWin, ByVal lText_XML As WinLicencie)
