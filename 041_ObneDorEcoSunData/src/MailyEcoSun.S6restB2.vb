@@ -8,9 +8,6 @@ Partial Public NotInheritable Class MailyEcoSun
     ''' <summary>Priority of the mails sent from now on (System.Net.Mail.MailPriority: 0 normal, 1 low, 2 high); it stays until set again.</summary>
     Public Shared mailImportance As System.Net.Mail.MailPriority = System.Net.Mail.MailPriority.Normal
 
-    ''' <summary>The address a test mail went to last, offered for the next test mail.</summary>
-    Public Shared Property PoslednaPouzitaTestMailAdresa As String = String.Empty
-
     ''' <summary>The user's mail settings that Start read.</summary>
     Private Shared _nastavenia As tNastaveniaEcoSunUzivatel
 

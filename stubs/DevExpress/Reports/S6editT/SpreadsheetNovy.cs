@@ -88,12 +88,13 @@ namespace DevExpress.Spreadsheet
         public PictureCollection Pictures { get; }
 
         /// <summary>The cell of a 0-based row and column.</summary>
-        public Cell this[int row, int column] => new Cell(this, Novy.Cell(row + 1, column + 1).AsRange());
+        public Cell this[int row, int column] => xl == null ? new Cell(this, row, column) : new Cell(this, Novy.Cell(row + 1, column + 1).AsRange());
         /// <summary>The cells of an A1 reference ("A4:P4", "1:1").</summary>
         public CellRange this[string reference] => Range(reference);
 
         public CellRange Range(string reference)
         {
+            if (xl == null) return RangeCitane(reference);
             var m = System.Text.RegularExpressions.Regex.Match(reference, @"^\s*(\d+)\s*:\s*(\d+)\s*$");
             IXLRange r = m.Success ? Novy.Range(int.Parse(m.Groups[1].Value), 1, int.Parse(m.Groups[2].Value), XLHelper.MaxColumnNumber)
                                    : Novy.Range(reference);
@@ -130,9 +131,11 @@ namespace DevExpress.Spreadsheet
     public partial class Cell : CellRange
     {
         internal Cell(Worksheet ws, IXLRange range) : base(ws, range) { }
-        public object Value
+        internal Cell(Worksheet ws, int row, int column) : base(ws, row, column, 1, 1) { }
+        /// <summary>A loaded workbook's cell gives its CellValue; a new workbook's cell is written through ClosedXML.</summary>
+        public new object Value
         {
-            get => r.FirstCell().Value;
+            get => r == null ? (object)base.Value : r.FirstCell().Value;
             set => r.FirstCell().Value = value;
         }
     }

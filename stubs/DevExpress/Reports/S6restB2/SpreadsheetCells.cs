@@ -114,8 +114,8 @@ namespace DevExpress.Spreadsheet
 
         internal XElement Data => Rows.Data;
 
-        /// <summary>The cell or range given by an A1 reference ("B5", "A1:C10").</summary>
-        public CellRange Range(string reference)
+        /// <summary>The cell or range of a loaded workbook given by an A1 reference ("B5", "A1:C10").</summary>
+        internal CellRange RangeCitane(string reference)
         {
             var parts = (reference ?? "").Split(':');
             var a = CellRange.Parse(parts[0]);
@@ -123,8 +123,6 @@ namespace DevExpress.Spreadsheet
             return new CellRange(this, Math.Min(a.row, b.row), Math.Min(a.col, b.col), Math.Abs(b.row - a.row) + 1, Math.Abs(b.col - a.col) + 1);
         }
 
-        /// <summary>The cell at a 0-based row and column.</summary>
-        public CellRange this[int rowIndex, int columnIndex] => new CellRange(this, rowIndex, columnIndex, 1, 1);
 
         /// <summary>The range from the first to the last row and column that hold a cell.</summary>
         public CellRange GetUsedRange()
