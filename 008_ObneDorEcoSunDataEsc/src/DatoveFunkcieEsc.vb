@@ -75,6 +75,7 @@ Public Class DatoveFunkcieEsc
 
 		Using in_Uow As UnitOfWorkEcoSun = New UnitOfWorkEcoSun(in_AplikaciaData)
 			KontrolaPreDatum(in_Uow, New Date(2025, 4, 1))
+			in_Uow.CommitChanges()
 		End Using
 	End Sub
 	''' <summary>

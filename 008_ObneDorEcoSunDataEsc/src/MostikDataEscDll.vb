@@ -10,6 +10,8 @@ Public Class MostikDataEscDll
         ' The base data is initialised first, then the business-trip module's data.
         MyBase.InitData(lAplikaciaData, lenRocne)
         InicializaciaESC.VytvorData(lAplikaciaData, lenRocne)
+        ' The trip code lists (meal allowances, permissions, holidays): nothing else calls DatoveFunkcieEsc's import.
+        DatoveFunkcieEsc.ImportCiselnikovEsc(lAplikaciaData, Nothing, lenRocne)
     End Sub
 
 End Class

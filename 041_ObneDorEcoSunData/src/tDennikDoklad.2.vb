@@ -355,7 +355,7 @@ Public Class tDennikDoklad
 		InitDruhDokladuCislo(NameOf(DruhDokladu), NameOf(CisloDokladu), NameOf(Datum))
 	End Sub
 
-	<Aggregated()>
+	<Aggregated(), Association("dennik-doklad", GetType(tDennik))>
 	Public ReadOnly Property Polozky As XPCollectionSun
 		Get
 			Return CType(GetCollection(NameOf(Polozky)), XPCollectionSun)

@@ -150,7 +150,7 @@ Public Class tDennikDokladSablona
     ''' <summary>
     ''' Aggregated makes the items part of the template, so XPO deletes them together with it.
     ''' </summary>
-    <Aggregated()>
+    <Aggregated(), Association("denniksab-dokladsab", GetType(tDennikSablona))>
     Public ReadOnly Property Polozky As XPCollectionSun
         Get
             Return GetCollection("Polozky")

@@ -15,7 +15,8 @@ Public Class EcoSunProstredie
     Private ReadOnly Monitor As New EswMonitorStandIn.MonitorServer()
     Private ReadOnly AppDP As AplikaciaData
 
-    Public Sub New(Optional provider As eXPOProviders = eXPOProviders.SQLite, Optional server As ServerDatabazy = Nothing)
+    ''' <param name="predNastavenim">Runs after the log-in, before the set-up (e.g. the licensed modules switched on).</param>
+    Public Sub New(Optional provider As eXPOProviders = eXPOProviders.SQLite, Optional server As ServerDatabazy = Nothing, Optional predNastavenim As Action(Of AplikaciaDataEcosun) = Nothing)
         Directory.CreateDirectory(Adresar)
         MostikyProgramu.Zaregistruj()
         App = New AplikaciaDataEcosun(ObneDor.Fw.Base.Licencie.DefaultModul, New SpolocneAppDataEcoSun())
@@ -51,6 +52,7 @@ Public Class EcoSunProstredie
         ' then the log-in: the administrator becomes the application's current user.
         Inicializacia.DataVytvor(App)
         App.AktualnyUzivatel = New UnitOfWorkEcoSun(App).FindObject(Of tUzivatel)(CriteriaOperator.Parse("TypUzivatel = ?", eTypUzivatel.AdminUzivatel))
+        predNastavenim?.Invoke(App)
         Nastav()
     End Sub
 
