@@ -1,5 +1,5 @@
 ' Written from its callers (S5 fix4): tHlavnaKniha.NapocetObdobia runs it in OnSaving, and RozdielAktObd
-' sums the stored RozdielNN columns it fills. Rozdiel = Má dať - Dal of the same period.
+' sums the stored RozdielNN columns it fills. Rozdiel = Má dať - Dal of the same period; PocstavNN/OkStavNN the running balance.
 Partial Public Class tHlavnaKniha
 
     Private Sub NapocitajRozdiely()
@@ -17,6 +17,14 @@ Partial Public Class tHlavnaKniha
         Rozdiel10 = MaDat10 - Dal10
         Rozdiel11 = MaDat11 - Dal11
         Rozdiel12 = MaDat12 - Dal12
+        ' The running balances on the account's side (MD_DL: debit for assets and costs, credit otherwise): the opening
+        ' balance (period 00), then each period's opening and closing balance; the year-end closing reads OkStav12.
+        Dim naMD = Ucet Is Nothing OrElse MD_DL()
+        OkStav00 = If(naMD, MaDat00 - Dal00, Dal00 - MaDat00)
+        For i = 1 To 12
+            SetMemberValue("Pocstav" & GetObd(i), GetMemberValue("OkStav" & GetObd(i - 1)))
+            SetMemberValue("OkStav" & GetObd(i), GetMemberValue("Pocstav" & GetObd(i)) + If(naMD, MD(i) - DL(i), DL(i) - MD(i)))
+        Next
     End Sub
 
 End Class

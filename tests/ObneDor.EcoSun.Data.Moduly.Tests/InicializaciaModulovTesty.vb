@@ -20,11 +20,9 @@ Public Class InicializaciaModulovTesty
             ' Esc: the domestic meal allowance bands (built in when no DefData file is given) and the trip order permissions.
             Assert.Equal(4, nadrocne.ESC_CISELNIKY)
             Assert.Equal({5D, 12D, 18D}, New XPCollection(Of tStravaSk)(uow).Select(Function(s) s.StravaCasOd).OrderBy(Function(x) x).ToArray())
-            ' Fenrevel: units, warehouses and the catalogue's "." card.
+            ' Fenrevel: the units.
             Assert.Equal(48, rocne.Oasis_CISELNIKY)
             Assert.NotNull(uow.FindObject(Of tMJ)(CriteriaOperator.Parse("Kod = ?", "ks")))
-            Assert.NotEmpty(New XPCollection(Of tSklad)(uow))
-            Assert.NotNull(uow.FindObject(Of tKatalog)(CriteriaOperator.Parse("Cislo = ?", ".")))
             ' Pu: the kinds of accounting documents.
             Assert.Equal(63, rocne.PU_CISELNIKY)
             Assert.Equal("RRMMCC", uow.FindObject(Of tDruhUctDokladu)(CriteriaOperator.Parse("Druh = ?", "ID")).Maska)

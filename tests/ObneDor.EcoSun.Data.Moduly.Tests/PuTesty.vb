@@ -32,6 +32,9 @@ Public Class PuTesty
             Dim id = uow.FindObject(Of tDruhUctDokladu)(CriteriaOperator.Parse("Druh = ?", "ID"))
             n.DruhDokladuUzatvDavka = id
             n.DruhDokladuOtvDavka = id
+            ' The home currency in the global settings (the check reads it).
+            Dim g = uow.FindObject(Of tNastaveniaEcoSunGlobal)(Nothing)
+            If g IsNot Nothing AndAlso g.DomacaMena Is Nothing Then g.DomacaMena = uow.FindObject(Of tMena)(CriteriaOperator.Parse("KodMeny = ?", "EUR"))
             uow.CommitChanges()
         End Using
         m.App.Nastavenia.GlobalPu.DeepReloadBezKolekcii()
@@ -71,7 +74,9 @@ Public Class PuTesty
         Call New HlavnaKnihaData(m.App).Generuj()
 
         Using uow As New UnitOfWorkEcoSun(m.App)
-            Assert.Equal(120D, Kniha(uow, "311100").MaDat03)
+            Dim diag = String.Join("; ", New XPCollection(Of tDennik)(uow).Where(Function(d) d.Ucet IsNot Nothing AndAlso d.Ucet.Ucet = "311100").Select(Function(d) $"{d.ObdobieMesiac}/{d.MaDat}/{d.DennikDoklad?.Zauctovane}/{d.DennikDoklad?.ObdobieMesiac}")) &
+                " | " & String.Join(",", Enumerable.Range(0, 13).Select(Function(i) CStr(Kniha(uow, "311100").GetMemberValue("MaDat" & i.ToString("00")))))
+            Assert.True(120D = Kniha(uow, "311100").MaDat03, diag)
             Assert.Equal(120D, Kniha(uow, "311100").OkStav12)
             Assert.Equal(100D, Kniha(uow, "602100").Dal03)
             Assert.Equal(50D, Kniha(uow, "211100").Dal03)
@@ -105,11 +110,13 @@ Public Class PuTesty
             End If
             SpolocneAppDataEcoSun.NaplnZoznamRokov(uow, m.App)
         End Using
+        Assert.True(m.App.ROTDict.HlavneRoky.ContainsKey(rokDo), String.Join(",", m.App.ROTDict.HlavneRoky.Keys))
         Dim dalsi = CType(m.App.Clone, AplikaciaDataEcosun)
         dalsi.ROT = New AppRokObdobieTyp With {.AppRok = m.App.ROTDict.HlavneRoky(rokDo), .Obdobie = 1, .Aplikacia = m.App.ROT.Aplikacia}
         dalsi.ClonovaneApp = True
         dalsi.PocetRocnychTabuliek = 0
-        If dalsi.ResetDatalayer(False, Nothing, False) Then dalsi.KonverziaRocnychTabuliek(False)
+        Dim konvertovat = dalsi.ResetDatalayer(False, Nothing, False)
+        If konvertovat Then dalsi.KonverziaRocnychTabuliek(False)
 
         ' 012 FormRocnaPu with "generate the batches" on: the copies, the closing and opening batches, the SQL run.
         Using rocna As New RocnaUzavierkaPu(dalsi, m.App, rokZ, rokDo) With {.GenerovatDavky = True}
@@ -122,7 +129,8 @@ Public Class PuTesty
         Using uow As New UnitOfWorkEcoSun(dalsi)
             Assert.Equal(120D, Kniha(uow, "311200").MaDat00)
             Assert.Equal(20D, Kniha(uow, "343200").Dal00)
-            Assert.Equal(50D, Kniha(uow, "211200").Dal00)
+            ' The cash account ended the year in credit (-50): the opening batch keeps the sign on the debit side.
+            Assert.Equal(-50D, Kniha(uow, "211200").MaDat00)
             Assert.Null(Kniha(uow, "602200"))
         End Using
         Using uow As New UnitOfWorkEcoSun(m.App)
