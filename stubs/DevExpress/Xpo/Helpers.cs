@@ -43,8 +43,11 @@ namespace DevExpress.Xpo.Helpers
         {
             if (op is OperandProperty p)
             {
-                var ms = Resolve(p.PropertyName, out _);
-                return ms?.Item1?.MemberType;
+                var m = Resolve(p.PropertyName, out _)?.Item1;
+                // "Ref.Oid" gives the reference's key value, as its column holds it; "Ref" and "Ref.This" give the object.
+                var last = p.PropertyName.Split('.').Last();
+                if (m?.ReferenceType != null && last != m.Name && last != "This") return m.ReferenceType.KeyProperty?.MemberType;
+                return m?.MemberType;
             }
             return null;
         }
