@@ -47,7 +47,7 @@ Partial Class EditOsoba
         Me.BLookUpEditXnoMail = New ObneDor.Fw.Win.bLookUpEditXno()
         Me.BLookUpEditXnoMobil = New ObneDor.Fw.Win.bLookUpEditXno()
         Me.BLookUpEditXnoTelefon = New ObneDor.Fw.Win.bLookUpEditXno()
-        Me.UPanelGridFilePrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+        Me.UPanelGridFilePrilohy = New uPanelGridFileEcoSun()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.UPanelGridProjekty = New ObneDor.Fw.Win.uPanelGrid()
         Me.BGridLookUpEditXnoPrevadzka = New ObneDor.Fw.Win.bGridLookUpEditXno()

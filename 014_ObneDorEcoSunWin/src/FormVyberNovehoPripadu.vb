@@ -23,14 +23,14 @@ Public Class FormVyberNovehoPripadu
         Me.Icon = pParentForm?.Icon
 
         ' Add any initialization after the InitializeComponent() call.
-        BRadioGroupTyp.Properties.Items.FirstOrDefault(Function(x) x.Value = eTypPripadu.ObchodnePripady).Enabled = NovyPripadPovoleny(eTypPripadu.ObchodnePripady)
+        BRadioGroupTyp.Properties.Items.FirstOrDefault(Function(x) x.Value = eTypPripadu.Obchod).Enabled = NovyPripadPovoleny(eTypPripadu.Obchod)
         ' Each eTypPripadu value set here must have a matching item in the designer list, or
         ' FirstOrDefault returns Nothing and setting Enabled throws.
-        BRadioGroupTyp.Properties.Items.FirstOrDefault(Function(x) x.Value = eTypPripadu.Projekty).Enabled = NovyPripadPovoleny(eTypPripadu.Projekty)
-        BRadioGroupTyp.Properties.Items.FirstOrDefault(Function(x) x.Value = eTypPripadu.ServisnePripady).Enabled = NovyPripadPovoleny(eTypPripadu.ServisnePripady)
-        BRadioGroupTyp.Properties.Items.FirstOrDefault(Function(x) x.Value = eTypPripadu.Reklamacie).Enabled = NovyPripadPovoleny(eTypPripadu.Reklamacie)
-        BRadioGroupTyp.Properties.Items.FirstOrDefault(Function(x) x.Value = eTypPripadu.Zakazky).Enabled = NovyPripadPovoleny(eTypPripadu.Zakazky)
-        BRadioGroupTyp.Properties.Items.FirstOrDefault(Function(x) x.Value = eTypPripadu.Schvalovanie).Enabled = NovyPripadPovoleny(eTypPripadu.Schvalovanie)
+        BRadioGroupTyp.Properties.Items.FirstOrDefault(Function(x) x.Value = eTypPripadu.Projekt).Enabled = NovyPripadPovoleny(eTypPripadu.Projekt)
+        BRadioGroupTyp.Properties.Items.FirstOrDefault(Function(x) x.Value = eTypPripadu.Servis).Enabled = NovyPripadPovoleny(eTypPripadu.Servis)
+        BRadioGroupTyp.Properties.Items.FirstOrDefault(Function(x) x.Value = eTypPripadu.Reklamácia).Enabled = NovyPripadPovoleny(eTypPripadu.Reklamácia)
+        BRadioGroupTyp.Properties.Items.FirstOrDefault(Function(x) x.Value = eTypPripadu.Zákazka).Enabled = NovyPripadPovoleny(eTypPripadu.Zákazka)
+        BRadioGroupTyp.Properties.Items.FirstOrDefault(Function(x) x.Value = eTypPripadu.Schvaľovanie).Enabled = NovyPripadPovoleny(eTypPripadu.Schvaľovanie)
     End Sub
 
     Friend Sub PredvolPovolenyTyp(typ As eTypPripadu)
@@ -100,23 +100,23 @@ Public Class FormVyberNovehoPripadu
         Select Case typ
             ' A type is offered when either its Pro or its Crm module is on and the user has W
             ' access to its agenda.
-            Case eTypPripadu.ObchodnePripady : Return (nastavenia.ProModulyObchodnePripady Or nastavenia.CrmModulyObchodnePripady) _
+            Case eTypPripadu.Obchod : Return (nastavenia.ProModulyObchodnePripady Or nastavenia.CrmModulyObchodnePripady) _
                     AndAlso uzivatel.PristupAgendyNovy("ObchodnePripady") = eOpravnenieAgendaUzivatelPZ.W
 
-            Case eTypPripadu.ServisnePripady : Return (nastavenia.ProModulyServisnePripady Or nastavenia.CrmModulyServisnePripady) _
+            Case eTypPripadu.Servis : Return (nastavenia.ProModulyServisnePripady Or nastavenia.CrmModulyServisnePripady) _
                     AndAlso uzivatel.PristupAgendyNovy("ServisnePripady") = eOpravnenieAgendaUzivatelPZ.W
 
-            Case eTypPripadu.Projekty : Return (nastavenia.ProModulyProjekty Or nastavenia.CrmModulyProjekty) _
+            Case eTypPripadu.Projekt : Return (nastavenia.ProModulyProjekty Or nastavenia.CrmModulyProjekty) _
                     AndAlso uzivatel.PristupAgendyNovy("Projekty") = eOpravnenieAgendaUzivatelPZ.W
 
-            Case eTypPripadu.Schvalovanie : Return (nastavenia.ProModulySchvalovanie Or nastavenia.CrmModulySchvalovanie) _
+            Case eTypPripadu.Schvaľovanie : Return (nastavenia.ProModulySchvalovanie Or nastavenia.CrmModulySchvalovanie) _
                     AndAlso uzivatel.PristupAgendyNovy("Schvalovanie") = eOpravnenieAgendaUzivatelPZ.W
 
             ' Zákazky can also be enabled by its standalone setting.
-            Case eTypPripadu.Zakazky : Return (nastavenia.ProModulyZakazky Or nastavenia.CrmModulyZakazky Or nastavenia.Zakazky) _
+            Case eTypPripadu.Zákazka : Return (nastavenia.ProModulyZakazky Or nastavenia.CrmModulyZakazky Or nastavenia.Zakazky) _
                     AndAlso uzivatel.PristupAgendyNovy("Zákazky") = eOpravnenieAgendaUzivatelPZ.W
 
-            Case eTypPripadu.Reklamacie : Return (nastavenia.ProModulyReklamacie Or nastavenia.CrmModulyReklamacie) _
+            Case eTypPripadu.Reklamácia : Return (nastavenia.ProModulyReklamacie Or nastavenia.CrmModulyReklamacie) _
                     AndAlso uzivatel.PristupAgendyNovy("Reklamácie") = eOpravnenieAgendaUzivatelPZ.W
 
         End Select

@@ -23,7 +23,7 @@ Partial Class GridDokument
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridDokument))
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.uPanelGridFileDokumenty = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+        Me.uPanelGridFileDokumenty = New uPanelGridFileEcoSun()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.RepositoryItemComboBoxVyber, System.ComponentModel.ISupportInitialize).BeginInit()

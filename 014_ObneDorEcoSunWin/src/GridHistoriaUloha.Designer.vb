@@ -96,7 +96,7 @@ Partial Class GridHistoriaUloha
         Me.UPanelGridUloha1.StlpcePostFix = Nothing
         Me.UPanelGridUloha1.StlpcePostFixPivot = Nothing
         Me.UPanelGridUloha1.TabIndex = 4
-        Me.UPanelGridUloha1.Typ = ObneDor.EcoSun.Data.eTypPripadu.Bez_Filtra
+        Me.UPanelGridUloha1.Typ = ObneDor.EcoSun.Data.eTypPripadu.Nič
         Me.UPanelGridUloha1.Uow = Nothing
         Me.UPanelGridUloha1.UseQuickSearch = True
         Me.UPanelGridUloha1.ZakazKopia = False

@@ -22,7 +22,7 @@ Partial Class GridKampan
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridKampan))
         Me.components = New System.ComponentModel.Container()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.PanelGridPrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+        Me.PanelGridPrilohy = New uPanelGridFileEcoSun()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.UPanelListViewMiestoVysielania = New ObneDor.EcoSun.Win.uPanelListViewMiestoVysielania()
         Me.RtFpanelPoznamka = New ObneDor.Fw.Win.RTFpanel()
@@ -293,7 +293,7 @@ Partial Class GridKampan
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents UPanelListViewMiestoVysielania As ObneDor.EcoSun.Win.uPanelListViewMiestoVysielania
     Friend WithEvents LayoutControlItemMiestoVysielania As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents PanelGridPrilohy As ObneDor.EcoSun.Win.uPanelGridFileEcoSun
+    Friend WithEvents PanelGridPrilohy As uPanelGridFileEcoSun
     Private WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
     Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
 End Class

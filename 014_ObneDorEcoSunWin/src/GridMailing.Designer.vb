@@ -34,7 +34,7 @@ Partial Class GridMailing
         Me.LayoutControlProgres = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlPrerusit = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.BackgroundWorkerMailing = New System.ComponentModel.BackgroundWorker()
-        Me.UPanelGridPrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+        Me.UPanelGridPrilohy = New uPanelGridFileEcoSun()
         Me.UPanelGridPripravene = New ObneDor.EcoSun.Win.uPanelGridMailingZoznam()
         Me.UPanelGridOdoslane = New ObneDor.EcoSun.Win.uPanelGridMailingZoznam()
         Me.PanelGridMailing = New ObneDor.EcoSun.Win.uPanelGridMailing()

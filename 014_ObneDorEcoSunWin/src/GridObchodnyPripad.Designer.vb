@@ -39,7 +39,7 @@ Partial Class GridObchodnyPripad
         Me.UPanelGridProjekt = New ObneDor.EcoSun.Win.uPanelGridProjekt()
         Me.uPanelGridZariadenie = New ObneDor.EcoSun.Win.uPanelGridZariadenie()
         Me.UPanelGridProjekty = New ObneDor.EcoSun.Win.uPanelGridProjekt()
-        Me.PanelGridPrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+        Me.PanelGridPrilohy = New uPanelGridFileEcoSun()
         Me.LayoutControlGroupVK = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem10 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlGroupUcastnici = New ObneDor.Fw.Win.bLayoutControlGroup()

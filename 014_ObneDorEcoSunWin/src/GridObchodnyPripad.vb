@@ -62,7 +62,7 @@ Public Class GridObchodnyPripad
 
         ' Typ must be set before TypLayout, which reads it. Only the Pravnik and Welnedor setups
         ' get a layout keyed by type; all others share the empty key.
-        UPanelGridProjekt.Typ = eTypPripadu.ObchodnyPripad
+        UPanelGridProjekt.Typ = eTypPripadu.Obchod
 
         If CType(Me.AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.Pravnik Or CType(Me.AplikaciaData,
                 AplikaciaDataEcosun).SpolocneAppData.Welnedor Then

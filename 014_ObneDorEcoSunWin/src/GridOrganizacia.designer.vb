@@ -32,7 +32,7 @@ Partial Class GridOrganizacia
         Me.uPanelGridProdukty = New ObneDor.EcoSun.Win.uPanelGridZariadenie
         Me.UPanelGridCisla = New ObneDor.EcoSun.Win.uPanelGridCislo
         Me.uPanelGridPrevadzky = New ObneDor.EcoSun.Win.uPanelGridPrevadzka
-        Me.PanelGridPrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun
+        Me.PanelGridPrilohy = New uPanelGridFileEcoSun
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox
         Me.UPanelGridOsoby = New ObneDor.EcoSun.Win.uPanelGridOsoba
         Me.uPanelGridAdresy = New ObneDor.EcoSun.Win.uPanelGridAdresa
@@ -751,7 +751,7 @@ Partial Class GridOrganizacia
         Me.UPanelGridProjekty.SpravcaRozlozeni = Nothing
         Me.UPanelGridProjekty.StlpcePostFix = Nothing
         Me.UPanelGridProjekty.StlpcePostFixPivot = Nothing
-        Me.UPanelGridProjekty.Typ = ObneDor.EcoSun.Data.eTypPripadu.neurceny
+        Me.UPanelGridProjekty.Typ = ObneDor.EcoSun.Data.eTypPripadu.Nič
         Me.UPanelGridProjekty.Uow = Nothing
         Me.UPanelGridProjekty.UseQuickSearch = True
         Me.UPanelGridProjekty.ZakazKopia = False
@@ -795,7 +795,7 @@ Partial Class GridOrganizacia
         Me.uPanelGridUlohy.SpravcaRozlozeni = Nothing
         Me.uPanelGridUlohy.StlpcePostFix = Nothing
         Me.uPanelGridUlohy.StlpcePostFixPivot = Nothing
-        Me.uPanelGridUlohy.Typ = ObneDor.EcoSun.Data.eTypPripadu.neurceny
+        Me.uPanelGridUlohy.Typ = ObneDor.EcoSun.Data.eTypPripadu.Nič
         Me.uPanelGridUlohy.Uow = Nothing
         Me.uPanelGridUlohy.UseQuickSearch = True
         Me.uPanelGridUlohy.ZakazKopia = False
@@ -1210,7 +1210,7 @@ Partial Class GridOrganizacia
     Friend WithEvents LayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents SplitterItemHlavny As ObneDor.Fw.Win.bSplitterItem
-    Friend WithEvents PanelGridPrilohy As ObneDor.EcoSun.Win.uPanelGridFileEcoSun
+    Friend WithEvents PanelGridPrilohy As uPanelGridFileEcoSun
     Friend WithEvents LayoutControlGroup6 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents uPanelGridPrevadzky As ObneDor.EcoSun.Win.uPanelGridPrevadzka
     Friend WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem

@@ -182,7 +182,7 @@ Partial Public Class GridOrganizacia
                     'pripady
                     UPanelGridProjekty.InitAsChildPanel(UPanelGridOrganizacia, "Pripady", Nothing, AplikaciaWin, False, False)
                     ' Typ is set after InitAsChildPanel.
-                    Me.UPanelGridProjekty.Typ = eTypPripadu.Neurcene
+                    Me.UPanelGridProjekty.Typ = eTypPripadu.Nič
 
                 End If
             Case LayoutControlGroup51.Name  ' Ulohy

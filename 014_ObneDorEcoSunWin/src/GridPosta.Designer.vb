@@ -23,7 +23,7 @@ Partial Class GridPosta
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridPosta))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.UPanelGridUlohy = New ObneDor.EcoSun.Win.uPanelGridUloha()
-        Me.UPanelPrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+        Me.UPanelPrilohy = New uPanelGridFileEcoSun()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.UPanelSpracovanie = New ObneDor.EcoSun.Win.uPanelGridSpracovanie()
         Me.PanelGridPosta = New ObneDor.EcoSun.Win.uPanelGridPosta()

@@ -29,7 +29,7 @@ Partial Class GridPrevadzka
         uPanelGridOsoby = New ObneDor.EcoSun.Win.uPanelGridOsoba()
         uPanelGridPrevadzky = New ObneDor.EcoSun.Win.uPanelGridPrevadzka()
         UPanelGridCisla = New ObneDor.EcoSun.Win.uPanelGridCislo()
-        PanelGridPrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+        PanelGridPrilohy = New uPanelGridFileEcoSun()
         RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         PanelGridOrganizacia = New ObneDor.EcoSun.Win.uPanelGridOrganizacia()
         uPanelGridAdresy = New ObneDor.EcoSun.Win.uPanelGridAdresa()

@@ -7,7 +7,7 @@ Imports ObneDor.Fw.Base
 Imports DevExpress.Data.Filtering
 
 ''' <summary>
-''' Grid of cases filtered to eTypPripadu.SpisOchoda; each tab below builds its child panel only
+''' Grid of cases filtered to eTypPripadu.Obchod; each tab below builds its child panel only
 ''' when the page is first opened.
 ''' </summary>
 Public Class GridPripadObchod
@@ -67,8 +67,8 @@ Public Class GridPripadObchod
 
         ' Both the collection filter and UPanelGridProjekt.Typ use SpisOchoda, so these two must
         ' change together.
-        MainCollection = New XPServerCollectionSourceSun(uowx, GetType(tPripad), CriteriaOperator.Parse("Typ=?", eTypPripadu.SpisOchoda), False)
-        UPanelGridProjekt.Typ = eTypPripadu.SpisOchoda
+        MainCollection = New XPServerCollectionSourceSun(uowx, GetType(tPripad), CriteriaOperator.Parse("Typ=?", eTypPripadu.Obchod), False)
+        UPanelGridProjekt.Typ = eTypPripadu.Obchod
         UPanelGridProjekt.JeGlobalny = False
 
         ' Pravnik and Welnedor get an empty TypLayout. Everyone else gets the case type.

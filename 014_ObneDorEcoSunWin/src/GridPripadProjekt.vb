@@ -110,9 +110,9 @@ Public Class GridPripadProjekt
         End If
         ' This collection is also passed to the note page's RTF panel, so it must stay the form's
         ' main collection.
-        Me.MainCollection = New XPServerCollectionSourceSun(Uow, GetType(tPripad), CriteriaOperator.Parse("Typ=?", eTypPripadu.Bezny), False)
+        Me.MainCollection = New XPServerCollectionSourceSun(Uow, GetType(tPripad), CriteriaOperator.Parse("Typ=?", eTypPripadu.Projekt), False)
 
-        UPanelGridProjekt.Typ = eTypPripadu.Bezny
+        UPanelGridProjekt.Typ = eTypPripadu.Projekt
         UPanelGridProjekt.JeGlobalny = False
 
         ' Typ is set just above and must come first, because the numeric layout key is taken from

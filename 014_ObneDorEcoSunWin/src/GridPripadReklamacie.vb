@@ -61,11 +61,11 @@ Public Class GridPripadReklamacie
             Dim Uow As New UnitOfWorkEcoSun(AplikaciaData)
             ' Passes the type as a parameter, so the server-side collection only ever holds
             ' complaint cases.
-            MainCollection = New Fw.Data.XPServerCollectionSourceSun(Uow, GetType(tPripad), DevExpress.Data.Filtering.CriteriaOperator.Parse("Typ=?", eTypPripadu.Reklamacia), False)
+            MainCollection = New Fw.Data.XPServerCollectionSourceSun(Uow, GetType(tPripad), DevExpress.Data.Filtering.CriteriaOperator.Parse("Typ=?", eTypPripadu.Reklamácia), False)
 
             ' Replaces the Projekt type set in the designer. It must come before TypLayout,
             ' which is derived from it.
-            UPanelGridProjekt.Typ = eTypPripadu.Reklamacia
+            UPanelGridProjekt.Typ = eTypPripadu.Reklamácia
             UPanelGridProjekt.JeGlobalny = False
 
             UPanelGridProjekt.TypLayout = CInt(UPanelGridProjekt.Typ)

@@ -149,7 +149,7 @@ Partial Class GridPripadSchvalovanie
         Me.UPanelGridProjekt.SpravcaRozlozeni = Nothing
         Me.UPanelGridProjekt.StlpcePostFix = Nothing
         Me.UPanelGridProjekt.StlpcePostFixPivot = Nothing
-        Me.UPanelGridProjekt.Typ = ObneDor.EcoSun.Data.eTypPripadu.INTERNY
+        Me.UPanelGridProjekt.Typ = ObneDor.EcoSun.Data.eTypPripadu.Schvaľovanie
         Me.UPanelGridProjekt.Uow = Nothing
         Me.UPanelGridProjekt.UseQuickSearch = True
         Me.UPanelGridProjekt.ZakazKopia = False

@@ -37,8 +37,8 @@ Public Class GridPripadSchvalovanie
             Dim oUow = New Data.UnitOfWorkEcoSun(AplikaciaData)
             ' The collection holds only approval cases. The panel's Typ below must match this
             ' filter, and it replaces the INTERNY value set in the designer.
-            MainCollection = New XPServerCollectionSourceSun(oUow, GetType(Data.tPripad), DevExpress.Data.Filtering.CriteriaOperator.Parse("Typ=?", Data.eTypPripadu.SCHVALOVACI), False)
-            UPanelGridProjekt.Typ = Data.eTypPripadu.SCHVALOVACI
+            MainCollection = New XPServerCollectionSourceSun(oUow, GetType(Data.tPripad), DevExpress.Data.Filtering.CriteriaOperator.Parse("Typ=?", Data.eTypPripadu.Schvaľovanie), False)
+            UPanelGridProjekt.Typ = Data.eTypPripadu.Schvaľovanie
 
             UPanelGridProjekt.JeGlobalny = False
             UPanelGridProjekt.TypLayout = UPanelGridProjekt.Typ

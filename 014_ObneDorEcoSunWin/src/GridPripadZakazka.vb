@@ -36,7 +36,7 @@ Public Class GridPripadZakazka
 
     Private Sub Inicializuj()
         ' Overrides the Projekt type set in the designer, so the panel works with job orders.
-        UPanelGridProjekt.Typ = eTypPripadu.ZAKAZKA
+        UPanelGridProjekt.Typ = eTypPripadu.Zákazka
         NastartujKategorie()
     End Sub
 
@@ -68,7 +68,7 @@ Public Class GridPripadZakazka
         Dim ls As New UnitOfWorkEcoSun(Me.AplikaciaData)
         ' Server-mode source restricted to job-order cases; the type is passed as a parameter, not
         ' spliced into the criteria text.
-        Me.MainCollection = New XPServerCollectionSourceSun(ls, GetType(tPripad), DevExpress.Data.Filtering.CriteriaOperator.Parse("Typ=?", eTypPripadu.Zakazka), False)
+        Me.MainCollection = New XPServerCollectionSourceSun(ls, GetType(tPripad), DevExpress.Data.Filtering.CriteriaOperator.Parse("Typ=?", eTypPripadu.Zákazka), False)
         UPanelGridProjekt.JeGlobalny = False
         ' Layouts are keyed by the type set in Inicializuj, which runs in the constructor before
         ' Load.

@@ -28,7 +28,7 @@ Partial Class GridProjekt
         ContainerSubjektovSpisu1 = New ObneDor.EcoSun.Win.ContainerSubjektovSpisu()
         UPanelGridPosta1 = New ObneDor.EcoSun.Win.uPanelGridPosta()
         RtFpanelPoznamka = New ObneDor.Fw.Win.RTFpanel()
-        PanelGridPrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+        PanelGridPrilohy = New uPanelGridFileEcoSun()
         RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         UPanelGridPraca1 = New ObneDor.EcoSun.Win.uPanelGridPraca()
         PanelGridUlohy = New ObneDor.EcoSun.Win.uPanelGridUloha()

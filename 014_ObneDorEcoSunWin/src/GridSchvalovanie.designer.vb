@@ -33,7 +33,7 @@ Partial Class GridSchvalovanie
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.PdfViewer1 = New DevExpress.XtraPdfViewer.PdfViewer()
-        Me.UPanelGridPrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+        Me.UPanelGridPrilohy = New uPanelGridFileEcoSun()
         Me.UPanelGridUloha1 = New ObneDor.EcoSun.Win.uPanelGridUloha()
         Me.UPanelGridLikvidacnyList1 = New ObneDor.EcoSun.Win.uPanelGridLikvidacnyList()
         Me.UPanelGridSchvalovanie1 = New ObneDor.EcoSun.Win.uPanelGridSchvalovanie()
@@ -204,7 +204,7 @@ Partial Class GridSchvalovanie
         Me.UPanelGridUloha1.SchovavatZalozku = True
         Me.UPanelGridUloha1.Size = New System.Drawing.Size(766, 236)
         Me.UPanelGridUloha1.TabIndex = 8
-        Me.UPanelGridUloha1.Typ = ObneDor.EcoSun.Data.eTypPripadu.ZiadostVypocet
+        Me.UPanelGridUloha1.Typ = ObneDor.EcoSun.Data.eTypPripadu.Schvaľovanie
         Me.UPanelGridUloha1.Uow = Nothing
         '
         'UPanelGridLikvidacnyList1
@@ -258,7 +258,7 @@ Partial Class GridSchvalovanie
         Me.UPanelGridSchvalovanie1.SchovavatZalozku = False
         Me.UPanelGridSchvalovanie1.Size = New System.Drawing.Size(774, 268)
         Me.UPanelGridSchvalovanie1.TabIndex = 4
-        Me.UPanelGridSchvalovanie1.Typ = ObneDor.EcoSun.Data.eTypPripadu.ZiadostVypocet
+        Me.UPanelGridSchvalovanie1.Typ = ObneDor.EcoSun.Data.eTypPripadu.Schvaľovanie
         Me.UPanelGridSchvalovanie1.Uow = Nothing
         '
         'LayoutControlGroup1

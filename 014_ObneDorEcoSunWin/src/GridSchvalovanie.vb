@@ -45,15 +45,15 @@ Public Class GridSchvalovanie
                 ' Only when SG is on and the user is in that group is the list narrowed to cases
                 ' the user is responsible for or holds a task on. Every other user sees all
                 ' VypocetPoistneho cases.
-                XPSource = New XPServerCollectionSourceSun(uowTmp, GetType(tPripad), CriteriaOperator.Parse("Typ = ? And (Zodpovedny = ? Or Ulohy[Zodpovedny = ?])", CInt(eTypPripadu.VypocetPoistneho), uzivatel, uzivatel), False)
+                XPSource = New XPServerCollectionSourceSun(uowTmp, GetType(tPripad), CriteriaOperator.Parse("Typ = ? And (Zodpovedny = ? Or Ulohy[Zodpovedny = ?])", CInt(eTypPripadu.Schvaľovanie), uzivatel, uzivatel), False)
             Else
-                XPSource = New XPServerCollectionSourceSun(uowTmp, GetType(tPripad), CriteriaOperator.Parse("Typ=?", CInt(eTypPripadu.VypocetPoistneho)), False)
+                XPSource = New XPServerCollectionSourceSun(uowTmp, GetType(tPripad), CriteriaOperator.Parse("Typ=?", CInt(eTypPripadu.Schvaľovanie)), False)
             End If
         Else
-            XPSource = New XPServerCollectionSourceSun(uowTmp, GetType(tPripad), CriteriaOperator.Parse("Typ=?", CInt(eTypPripadu.VypocetPoistneho)), False)
+            XPSource = New XPServerCollectionSourceSun(uowTmp, GetType(tPripad), CriteriaOperator.Parse("Typ=?", CInt(eTypPripadu.Schvaľovanie)), False)
         End If
 
-        UPanelGridSchvalovanie1.Typ = eTypPripadu.VypocetPoistneho
+        UPanelGridSchvalovanie1.Typ = eTypPripadu.Schvaľovanie
 
         UPanelGridSchvalovanie1.InitAsParent(XPSource, GetType(EditProjekt), Me.AplikaciaWin, False, False)
         UPanelGridUloha1.InitAsChildPanel(UPanelGridSchvalovanie1, tPripad.Fields.Ulohy.PropertyName, Nothing, AplikaciaWin, False, False)

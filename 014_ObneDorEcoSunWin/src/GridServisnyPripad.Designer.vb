@@ -31,7 +31,7 @@ Partial Class GridServisnyPripad
         Me.UPanelGridProjekt = New ObneDor.EcoSun.Win.uPanelGridProjekt()
         Me.uPanelGridZariadenie = New ObneDor.EcoSun.Win.uPanelGridZariadenie()
         Me.UPanelGridProjekty = New ObneDor.EcoSun.Win.uPanelGridProjekt()
-        Me.PanelGridPrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+        Me.PanelGridPrilohy = New uPanelGridFileEcoSun()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()
         Me.LayoutControlGroup2 = New ObneDor.Fw.Win.bLayoutControlGroup()
@@ -673,7 +673,7 @@ Partial Class GridServisnyPripad
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
     Friend WithEvents SplitterItem1 As ObneDor.Fw.Win.bSplitterItem
-    Friend WithEvents PanelGridPrilohy As ObneDor.EcoSun.Win.uPanelGridFileEcoSun
+    Friend WithEvents PanelGridPrilohy As uPanelGridFileEcoSun
     Friend WithEvents LayoutControlGroup7 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents UPanelGridProjekty As ObneDor.EcoSun.Win.uPanelGridProjekt
     Friend WithEvents LayoutControlItem9 As ObneDor.Fw.Win.bLayoutControlItem

@@ -33,9 +33,9 @@ Public Class GridServisnyPripad : Inherits bXtraForm
         Dim UowPers As New UnitOfWorkEcoSun(AplikaciaData)
         ' Only rows with Typ equal to ServisnyPripad are loaded. The note panel is bound to this
         ' same source.
-        Dim lLinqSource = New XPServerCollectionSourceSun(UowPers, GetType(tPripad), DevExpress.Data.Filtering.CriteriaOperator.Parse("Typ=?", eTypPripadu.ServisnyPripad), False)
+        Dim lLinqSource = New XPServerCollectionSourceSun(UowPers, GetType(tPripad), DevExpress.Data.Filtering.CriteriaOperator.Parse("Typ=?", eTypPripadu.Servis), False)
 
-        UPanelGridProjekt.Typ = eTypPripadu.ServisnyPripad
+        UPanelGridProjekt.Typ = eTypPripadu.Servis
         UPanelGridProjekt.TypLayout = UPanelGridProjekt.Typ
 
         UPanelGridProjekt.InitAsParent(lLinqSource, GetType(EditProjekt), Me.AplikaciaWin, False, False)

@@ -31,7 +31,7 @@ Partial Class GridZiadanky
         Me.BLayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.BLayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.BLayoutControlGroup2 = New ObneDor.Fw.Win.bLayoutControlGroup()
-        Me.uPanelPrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+        Me.uPanelPrilohy = New uPanelGridFileEcoSun()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BLayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -47,7 +47,7 @@ Partial Class frmEditAktivita
         Me.BLookUpVykonal = New ObneDor.Fw.Win.bLookUpEditXpc()
         Me.BLookUpUskutocnene = New ObneDor.Fw.Win.bLookUpEditXpc()
         Me.BDateEditTerminDokonceniaDo = New ObneDor.Fw.Win.bDateEdit()
-        Me.UPanelPrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+        Me.UPanelPrilohy = New uPanelGridFileEcoSun()
         Me.BMemoEditKomentar = New ObneDor.Fw.Win.bMemoEdit()
         Me.BDateEditZmenene = New ObneDor.Fw.Win.bDateEdit()
         Me.LayoutControlTerminDokonceniaDo = New ObneDor.Fw.Win.bLayoutControlItem()
@@ -989,7 +989,7 @@ Partial Class frmEditAktivita
     Friend WithEvents BDateEditTerminDokonceniaDo As ObneDor.Fw.Win.bDateEdit
     Friend WithEvents LayoutControlTerminDokonceniaDo As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlGroup2 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelPrilohy As ObneDor.EcoSun.Win.uPanelGridFileEcoSun
+    Friend WithEvents UPanelPrilohy As uPanelGridFileEcoSun
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents BLookUpUskutocnene As ObneDor.Fw.Win.bLookUpEditXpc

@@ -9,11 +9,11 @@ Imports System.Text
 Imports ObneDor.Fw.Win
 Imports System.IO
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class AldeRixImportNosicovPST
   Public oAplikaciaWin As AplikaciaWin
   Dim oAplikaciaData As AplikaciaData
-  Dim uow As ObneDor.SelneRix.Data.UnitOfWorkSelneRix
+  Dim uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun
   Dim Session As RDOSession
   Dim RtfControl As New RichTextBox
 
@@ -36,7 +36,7 @@ Public Class AldeRixImportNosicovPST
       Session = RedemptionLoader.new_RDOSession
       Session.LogonPstStore(vybr.Subor, 1, "Nosiče")
 
-      uow = New ObneDor.SelneRix.Data.UnitOfWorkSelneRix(oAplikaciaWin.AplikaciaData)
+      uow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
       Dim hs As String = ""
       Dim typ As String = ""
       Dim login As String = ""
@@ -129,7 +129,7 @@ Public Class AldeRixImportNosicovPST
   Private Sub UlozNosicAE(exchNosic As Redemption.RDOTaskItem, hs As String, typ As tKategoriaPripadu, kategoria As String)
     Info.Cakaj(True, "Prebieha import nosičov z PST - " & exchNosic.Subject)
 
-    Dim nosic As New ObneDor.SelneRix.Data.tPripad(uow)
+    Dim nosic As New ObneDor.EcoSun.Data.tPripad(uow)
     nosic.WriteLog = False
     nosic.Typ = Data.eTypPripadu.Interny
     nosic.Kategoria = typ
@@ -164,7 +164,7 @@ Public Class AldeRixImportNosicovPST
   End Sub
 
   Private Sub UlozNosicOstatne(exchNosic As Redemption.RDOTaskItem, hs As String, typ As tKategoriaPripadu, kategoria As String, login As String)
-    Dim nosic As New ObneDor.SelneRix.Data.tPripad(uow)
+    Dim nosic As New ObneDor.EcoSun.Data.tPripad(uow)
     Info.Cakaj(True, "Prebieha import nosičov z PST - " & exchNosic.Subject)
 
     nosic.WriteLog = False

@@ -13,7 +13,7 @@ Imports System.ComponentModel.DataAnnotations
 Imports System.Text.RegularExpressions
 Imports System.Data.SqlClient
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 
 	''' <summary>
 	''' Imports subjects and bank accounts from the source SQL Server database into tOrganizacia.

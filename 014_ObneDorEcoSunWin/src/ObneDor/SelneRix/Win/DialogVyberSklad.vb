@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Win
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class DialogVyberSklad
     Inherits bXtraForm
 
@@ -16,7 +16,7 @@ Public Class DialogVyberSklad
         End Get
     End Property
 
-    Private Uow As SelneRix.Data.UnitOfWorkSelneRix
+    Private Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun
 
     ''' <summary>
     ''' Leaves the lookup unbound and Uow unset.
@@ -28,8 +28,8 @@ Public Class DialogVyberSklad
         MyBase.New(lAplikaciaWin)
         InitializeComponent()
 
-        Uow = New SelneRix.Data.UnitOfWorkSelneRix(Me.AplikaciaData)
-        SpolFun.BindXpoLookup(BLookUpEditSklad, "CisloNazov", New XPCollectionSun(Of SelneRix.Data.tSklad)(Uow), Nothing, {"Cislo", "Nazov"}, Nothing, 0)
+        Uow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(Me.AplikaciaData)
+        SpolFun.BindXpoLookup(BLookUpEditSklad, "CisloNazov", New XPCollectionSun(Of EcoSun.Data.tSklad)(Uow), Nothing, {"Cislo", "Nazov"}, Nothing, 0)
     End Sub
 
     Private Sub BSimpleButtonOK_Click(sender As Object, e As EventArgs) Handles BSimpleButtonOK.Click
@@ -41,7 +41,7 @@ Public Class DialogVyberSklad
 
         ' EditValue holds the chosen tSklad object from the bound collection, so only its Oid is
         ' kept.
-        _SkladOid = CType(BLookUpEditSklad.EditValue, SelneRix.Data.tSklad).Oid
+        _SkladOid = CType(BLookUpEditSklad.EditValue, EcoSun.Data.tSklad).Oid
 
         Me.DialogResult = DialogResult.OK
         Me.Close()

@@ -33,7 +33,7 @@ Partial Public Class EditBiPrehlad
         ' Whether fiscal-year selection applies depends on the report's table class.
         JeRocna = EditObjectBiPrehlad.Uow.AplikaciaDataSelneRix.SpolocneAppData.JeRocna(EditObjectBiPrehlad.Uow.GetClassInfo(EditObjectBiPrehlad.DajTypTabulky))
         If JeRocna Then
-            Dim cr As New XPCollectionSun(Of ObneDor.SelneRix.Data.tUctovnyRok)(EditUnitOfWork)
+            Dim cr As New XPCollectionSun(Of ObneDor.EcoSun.Data.tUctovnyRok)(EditUnitOfWork)
             Dim sorting As New SortingCollection
             ' Years are listed in descending order of Nazov.
             sorting.Add(New DevExpress.Xpo.SortProperty("Nazov", DevExpress.Xpo.DB.SortingDirection.Descending))
@@ -371,7 +371,7 @@ Partial Public Class EditBiPrehlad
 
     Private Sub InitLicencie()
         ' The licence count check runs only when Licencie.Nove24 is set.
-        If Licencie.Nove24 Then AplikaciaWin.SpolocneAppWin.LicenciaPocet(EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tBiPrehlad), "AppBILimit", Me, "AppBIDemo", 1, Nothing)
+        If Licencie.Nove24 Then AplikaciaWin.SpolocneAppWin.LicenciaPocet(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tBiPrehlad), "AppBILimit", Me, "AppBIDemo", 1, Nothing)
     End Sub
 
 

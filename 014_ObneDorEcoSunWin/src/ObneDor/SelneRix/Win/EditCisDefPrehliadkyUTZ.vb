@@ -1,5 +1,5 @@
 Imports ObneDor.EcoSun.Win
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class EditCisDefPrehliadkyUTZ
     Inherits ObneDor.Fw.Win._frmEditDetail
 
@@ -26,24 +26,24 @@ Public Class EditCisDefPrehliadkyUTZ
 
     Private Sub InitProperties()
 
-        BImageComboBoxEditDruhZariadenia.SetParams(Me, "DruhUtz", GetType(ObneDor.SelneRix.Data.EnumDruhUTZ), False)
+        BImageComboBoxEditDruhZariadenia.SetParams(Me, "DruhUtz", GetType(ObneDor.EcoSun.Data.EnumDruhUTZ), False)
 
         BindXpoLookup(BLookUpEditXnoVykonavatel,
                       "Vykonavatel",
-                      New ObneDor.Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tUtzVykonavatelPrehliadky)),
+                      New ObneDor.Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tUtzVykonavatelPrehliadky)),
                       "VykonavatelPrehliadky!",
                       New String() {"Vykonavatel"}
                      )
 
         BindXpoTextEdit(BTextEditInterval, "Interval")
-        BindImageComboBoxEditEnum(BImageComboBoxEditMierka, GetType(ObneDor.SelneRix.Data.eMierka), "Mierka", False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditMierka, GetType(ObneDor.EcoSun.Data.eMierka), "Mierka", False)
 
         ' The choice is made once from DruhUtz at binding time. For Rozvadzace both lookups list
         ' all rows; any other type filters them by that value.
-        If CType(EditObject, ObneDor.SelneRix.Data.tUtzCisDefiniciaPrehliadky).DruhUtz = ObneDor.SelneRix.Data.EnumDruhUTZ.Rozvadzace Then
+        If CType(EditObject, ObneDor.EcoSun.Data.tUtzCisDefiniciaPrehliadky).DruhUtz = ObneDor.EcoSun.Data.EnumDruhUTZ.Rozvadzace Then
             BindXpoLookup(BLookUpEditXnoSkupinaKod,
                            "SkupinaKod",
-                           New ObneDor.Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tSkupinaUtz)),
+                           New ObneDor.Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tSkupinaUtz)),
                            "SkupinaUtz!",
                            New String() {"SkupinaKod",
                                          "SkupinaNazov"}
@@ -51,17 +51,17 @@ Public Class EditCisDefPrehliadkyUTZ
 
             BindXpoLookup(BLookUpEditXnoDruhPrehliadky,
                            "Nazov",
-                           New ObneDor.Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tUtzDruhPrehliadky)),
+                           New ObneDor.Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tUtzDruhPrehliadky)),
                            "DruhPrehliadky!",
-                           New String() {ObneDor.SelneRix.Data.tDruhPrehliadky.Fields.Nazov.PropertyName}
+                           New String() {ObneDor.EcoSun.Data.tDruhPrehliadky.Fields.Nazov.PropertyName}
                            )
 
         Else
             BindXpoLookup(BLookUpEditXnoSkupinaKod,
                            "SkupinaKod",
-                           New ObneDor.Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tSkupinaUtz),
+                           New ObneDor.Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tSkupinaUtz),
                                                                 DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhUtz = ? ",
-                                                                                       CType(EditObject, ObneDor.SelneRix.Data.tUtzCisDefiniciaPrehliadky).DruhUtz)),
+                                                                                       CType(EditObject, ObneDor.EcoSun.Data.tUtzCisDefiniciaPrehliadky).DruhUtz)),
                            "SkupinaUtz!",
                            New String() {"SkupinaKod",
                                          "SkupinaNazov"}
@@ -69,9 +69,9 @@ Public Class EditCisDefPrehliadkyUTZ
 
             BindXpoLookup(BLookUpEditXnoDruhPrehliadky,
                            "Nazov",
-                           New ObneDor.Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tUtzDruhPrehliadky),
+                           New ObneDor.Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tUtzDruhPrehliadky),
                                                                 DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhUtz = ? ",
-                                                                                       CType(EditObject, ObneDor.SelneRix.Data.tUtzCisDefiniciaPrehliadky).DruhUtz)),
+                                                                                       CType(EditObject, ObneDor.EcoSun.Data.tUtzCisDefiniciaPrehliadky).DruhUtz)),
                            "DruhPrehliadky!",
                            New String() {"Nazov"}
                            )
@@ -80,7 +80,7 @@ Public Class EditCisDefPrehliadkyUTZ
         BindXpoTextEdit(BMemoEditPopis, "Popis")
         BindXpoCheckEdit(BCheckEditLenSkuskaPrvehoKs, "LenSkuskaPrvehoKs")
 
-        BindImageComboBoxEditEnum(BImageComboBoxEditGenerovatPodla, GetType(ObneDor.SelneRix.Data.EnumGenerujPodla), "GenerujPodla", False)
+        BindImageComboBoxEditEnum(BImageComboBoxEditGenerovatPodla, GetType(ObneDor.EcoSun.Data.EnumGenerujPodla), "GenerujPodla", False)
 
     End Sub
 
@@ -96,7 +96,7 @@ Public Class EditCisDefPrehliadkyUTZ
     Private Sub SetFieldsFromParent()
 
         BImageComboBoxEditDruhZariadenia.Enabled = False
-        With CType(EditObject, ObneDor.SelneRix.Data.tUtzCisDefiniciaPrehliadky)
+        With CType(EditObject, ObneDor.EcoSun.Data.tUtzCisDefiniciaPrehliadky)
             BImageComboBoxEditDruhZariadenia.EditValue = .DruhUtz
             BImageComboBoxEditDruhZariadenia.Enabled = False
             BLookUpEditXnoSkupinaKod.EditValue = .SkupinaUtz
@@ -110,11 +110,11 @@ Public Class EditCisDefPrehliadkyUTZ
         ' Without a parent, type and group stay empty and editable.
         If ParentObject Is Nothing Then Exit Sub
 
-        With CType(EditObject, ObneDor.SelneRix.Data.tUtzCisDefiniciaPrehliadky)
+        With CType(EditObject, ObneDor.EcoSun.Data.tUtzCisDefiniciaPrehliadky)
 
             ' This is an exact type match, so a subclass of tSkupinaUtz falls through to the Else
             ' branch.
-            If ParentObject.GetType Is GetType(ObneDor.SelneRix.Data.tSkupinaUtz) Then
+            If ParentObject.GetType Is GetType(ObneDor.EcoSun.Data.tSkupinaUtz) Then
 
                 ' Yes saves and commits the parent; No and Cancel both continue without saving.
                 ' The new record is added to the parent's CisDefiniciePrehliadky only inside this
@@ -123,29 +123,29 @@ Public Class EditCisDefPrehliadkyUTZ
                     If MsgBox("Rodičovský záznam obsahuje zmeny. Uložiť zmeny ?", MsgBoxStyle.YesNoCancel, "Vysporiadanie zmien") = MsgBoxResult.Yes Then
                         ParentObject.SaveAndCommit()
                     End If
-                    CType(ParentObject, ObneDor.SelneRix.Data.tSkupinaUtz).CisDefiniciePrehliadky.Add(EditObject)
+                    CType(ParentObject, ObneDor.EcoSun.Data.tSkupinaUtz).CisDefiniciePrehliadky.Add(EditObject)
                 End If
 
-                .DruhUtz = CType(ParentObject, ObneDor.SelneRix.Data.tSkupinaUtz).DruhUtz
-                .SkupinaUtz = CType(ParentObject, ObneDor.SelneRix.Data.tSkupinaUtz)
+                .DruhUtz = CType(ParentObject, ObneDor.EcoSun.Data.tSkupinaUtz).DruhUtz
+                .SkupinaUtz = CType(ParentObject, ObneDor.EcoSun.Data.tSkupinaUtz)
                 SetFieldsFromParent()
             Else
-                If TypeOf ParentObject Is ObneDor.SelneRix.Data.tUtzCisDefiniciaPrehliadky Then
-                    .DruhUtz = CType(ParentObject, ObneDor.SelneRix.Data.tUtzCisDefiniciaPrehliadky).DruhUtz
-                    If CType(ParentObject, ObneDor.SelneRix.Data.tUtzCisDefiniciaPrehliadky).SkupinaUtz IsNot Nothing Then
+                If TypeOf ParentObject Is ObneDor.EcoSun.Data.tUtzCisDefiniciaPrehliadky Then
+                    .DruhUtz = CType(ParentObject, ObneDor.EcoSun.Data.tUtzCisDefiniciaPrehliadky).DruhUtz
+                    If CType(ParentObject, ObneDor.EcoSun.Data.tUtzCisDefiniciaPrehliadky).SkupinaUtz IsNot Nothing Then
                         ' The group is fetched again by Oid in this record's own Session, so the
                         ' reference never points to an object from the parent's session. If the
                         ' Oid is not found there, SkupinaUtz keeps its previous value.
-                        If .Session.GetObjectByKey(Of ObneDor.SelneRix.Data.tSkupinaUtz)(CType(ParentObject, ObneDor.SelneRix.Data.tUtzCisDefiniciaPrehliadky).SkupinaUtz.Oid) IsNot Nothing Then
-                            .SkupinaUtz = .Session.GetObjectByKey(Of ObneDor.SelneRix.Data.tSkupinaUtz)(CType(ParentObject, ObneDor.SelneRix.Data.tUtzCisDefiniciaPrehliadky).SkupinaUtz.Oid)
+                        If .Session.GetObjectByKey(Of ObneDor.EcoSun.Data.tSkupinaUtz)(CType(ParentObject, ObneDor.EcoSun.Data.tUtzCisDefiniciaPrehliadky).SkupinaUtz.Oid) IsNot Nothing Then
+                            .SkupinaUtz = .Session.GetObjectByKey(Of ObneDor.EcoSun.Data.tSkupinaUtz)(CType(ParentObject, ObneDor.EcoSun.Data.tUtzCisDefiniciaPrehliadky).SkupinaUtz.Oid)
                         End If
                     End If
                 End If
-                If TypeOf ParentObject Is ObneDor.SelneRix.Data.tZariadenie Then
-                    .DruhUtz = CType(ParentObject, ObneDor.SelneRix.Data.tZariadenie).DruhUtz
-                    If CType(ParentObject, ObneDor.SelneRix.Data.tZariadenie).Skupina IsNot Nothing Then
-                        If .Session.GetObjectByKey(Of ObneDor.SelneRix.Data.tSkupinaUtz)(CType(ParentObject, ObneDor.SelneRix.Data.tZariadenie).Skupina.Oid) IsNot Nothing Then
-                            .SkupinaUtz = .Session.GetObjectByKey(Of ObneDor.SelneRix.Data.tSkupinaUtz)(CType(ParentObject, ObneDor.SelneRix.Data.tZariadenie).Skupina.Oid)
+                If TypeOf ParentObject Is ObneDor.EcoSun.Data.tZariadenie Then
+                    .DruhUtz = CType(ParentObject, ObneDor.EcoSun.Data.tZariadenie).DruhUtz
+                    If CType(ParentObject, ObneDor.EcoSun.Data.tZariadenie).Skupina IsNot Nothing Then
+                        If .Session.GetObjectByKey(Of ObneDor.EcoSun.Data.tSkupinaUtz)(CType(ParentObject, ObneDor.EcoSun.Data.tZariadenie).Skupina.Oid) IsNot Nothing Then
+                            .SkupinaUtz = .Session.GetObjectByKey(Of ObneDor.EcoSun.Data.tSkupinaUtz)(CType(ParentObject, ObneDor.EcoSun.Data.tZariadenie).Skupina.Oid)
                         End If
                     End If
                 End If

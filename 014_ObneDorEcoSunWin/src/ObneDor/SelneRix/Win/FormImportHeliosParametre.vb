@@ -6,7 +6,7 @@ Imports ObneDor.Fw.Win
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Base.App
 Imports DevExpress.XtraEditors.DXErrorProvider
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class FormImportHeliosParametre
     ''' <summary>
     ''' lImportHelper is ByRef so the caller receives this form's helper instance.

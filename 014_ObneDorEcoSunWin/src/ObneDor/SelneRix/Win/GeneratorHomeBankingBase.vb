@@ -14,7 +14,7 @@ Imports DevExpress.Xpo
 Imports DevExpress.XtraEditors
 Imports System.Xml
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 ''' <summary>
 ''' Base for bank-specific generators. Subclasses override the Priprav, FDF and XML hooks and
 ''' VyberReport, and build fields through the Daj functions. It holds per-line state, so one

@@ -1,7 +1,7 @@
 Imports ObneDor.EcoSun.Win
 Imports ObneDor.SelneRix.Data
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class GeneratoryHomeBanking_0900
     Inherits GeneratorHomeBankingBase
 

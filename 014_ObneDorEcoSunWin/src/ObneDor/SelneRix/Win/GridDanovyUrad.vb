@@ -10,7 +10,7 @@ Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraLayout
 Imports DevExpress.Utils
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 
     Partial Public Class GridDanovyUrad
         Inherits bXtraForm
@@ -50,7 +50,7 @@ Namespace Global.ObneDor.SelneRix.Win
             ' their data sources.
             If mPrilohyViditelnost Then
                 UPanelGridBankovyUcet.InitAsChildPanel(UPanelGridZdravPoistovna, "BankoveUcty", GetType(EditBankovyUcet), AplikaciaWin, False, False)
-                UPanelGridFilePrilohy.InitAsChildPanel(UPanelGridZdravPoistovna, ObneDor.SelneRix.Data.tOrganizacia.Fields.Prilohy.PropertyName, Nothing, AplikaciaWin, False, False)
+                UPanelGridFilePrilohy.InitAsChildPanel(UPanelGridZdravPoistovna, ObneDor.EcoSun.Data.tOrganizacia.Fields.Prilohy.PropertyName, Nothing, AplikaciaWin, False, False)
                 UPanelGridFilePrilohy.BarSubItemTlac.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
             Else
                 LayNewPouzit = False

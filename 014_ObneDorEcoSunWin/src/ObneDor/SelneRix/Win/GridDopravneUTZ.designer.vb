@@ -1,5 +1,5 @@
 Imports ObneDor.EcoSun.Win
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class GridDopravneUTZ
     Inherits ObneDor.Fw.Win.bXtraForm
@@ -30,7 +30,7 @@ Partial Class GridDopravneUTZ
         Me.BXtraTabPageHarmonogram = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageBezpecnostnePrislusenstvo = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageObsluha = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.UPanelGridZariadenieUTZ = New ObneDor.SelneRix.Win.uPanelGridZariadenieUTZ()
+        Me.UPanelGridZariadenieUTZ = New ObneDor.EcoSun.Win.uPanelGridZariadenieUTZ()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()
@@ -253,7 +253,7 @@ Partial Class GridDopravneUTZ
 
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridZariadenieUTZ As ObneDor.SelneRix.Win.uPanelGridZariadenieUTZ
+    Friend WithEvents UPanelGridZariadenieUTZ As ObneDor.EcoSun.Win.uPanelGridZariadenieUTZ
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BXtraTabControl1 As ObneDor.Fw.Win.bXtraTabControl
     Friend WithEvents BXtraTabPagePrehliadky As ObneDor.Fw.Win.bXtraTabPage

@@ -5,7 +5,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 Imports ObneDor.SelneRix.Data
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 ''' <summary>
 ''' Equipment list on top with a detail tab per item below; the list's panel name and postfix follow
 ''' SposobEvidencie.

@@ -6,7 +6,7 @@ Imports ObneDor.Fw.Win
 Imports DevExpress.XtraBars
 Imports DevExpress.Xpo
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class GridElektrickeUTZ
 
 #Region "Public & private premenne"

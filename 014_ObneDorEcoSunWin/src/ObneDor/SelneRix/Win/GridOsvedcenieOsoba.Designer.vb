@@ -27,7 +27,7 @@ Partial Class GridOsvedcenieOsoba
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridOsvedcenieOsoba))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.BLayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
-        Me.UPanelGridOsvedcenieOsoba1 = New ObneDor.SelneRix.Win.uPanelGridOsvedcenieOsoba()
+        Me.UPanelGridOsvedcenieOsoba1 = New ObneDor.EcoSun.Win.uPanelGridOsvedcenieOsoba()
         Me.BLayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BLayoutControl1.SuspendLayout()

@@ -1,8 +1,8 @@
 Imports ObneDor.EcoSun.Win
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class GridPredpisPripad
-    Inherits ObneDor.SelneRix.Win.bXtraFormSelneRix
+    Inherits ObneDor.EcoSun.Win.bXtraFormEcoSun
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

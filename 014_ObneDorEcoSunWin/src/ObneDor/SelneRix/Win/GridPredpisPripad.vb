@@ -8,7 +8,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Data
 Imports System.Windows.Forms
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class GridPredpisPripad : Inherits bXtraFormSelneRix
 
     Public Sub New(ByVal lAplikaciaWin As AplikaciaWin)

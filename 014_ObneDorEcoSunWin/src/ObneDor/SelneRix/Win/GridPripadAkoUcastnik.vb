@@ -2,9 +2,9 @@ Imports ObneDor.EcoSun.Win
 Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Win
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class GridPripadAkoUcastnik
-    Inherits ObneDor.SelneRix.Win.bXtraFormSelneRix
+    Inherits ObneDor.EcoSun.Win.bXtraFormEcoSun
     Private Organizacia As tOrganizacia
     Private Uow As UnitOfWorkSelneRix
 

@@ -1,5 +1,5 @@
 Imports ObneDor.EcoSun.Win
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class GridPripadServis
     Inherits ObneDor.Fw.Win.bXtraForm
@@ -43,7 +43,7 @@ Partial Class GridPripadServis
         Me.tabOV = New ObneDor.Fw.Win.bXtraTabPage()
         Me.tabPolOPF = New ObneDor.Fw.Win.bXtraTabPage()
         Me.tabCP = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.UPanelGridProjekt = New ObneDor.SelneRix.Win.uPanelGridProjekt()
+        Me.UPanelGridProjekt = New ObneDor.EcoSun.Win.uPanelGridProjekt()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem7 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItem3 = New ObneDor.Fw.Win.bLayoutControlItem()
@@ -306,7 +306,7 @@ Partial Class GridPripadServis
         Me.UPanelGridProjekt.SpravcaRozlozeni = Nothing
         Me.UPanelGridProjekt.StlpcePostFix = Nothing
         Me.UPanelGridProjekt.StlpcePostFixPivot = Nothing
-        Me.UPanelGridProjekt.Typ = Global.ObneDor.SelneRix.Data.eTypPripadu.ProjektOsobna
+        Me.UPanelGridProjekt.Typ = Global.ObneDor.EcoSun.Data.eTypPripadu.Servis
         Me.UPanelGridProjekt.Uow = Nothing
         Me.UPanelGridProjekt.UseQuickSearch = True
         Me.UPanelGridProjekt.ZakazKopia = False

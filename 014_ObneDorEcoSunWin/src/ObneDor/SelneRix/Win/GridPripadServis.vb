@@ -13,7 +13,7 @@ Imports DevExpress.Data.Utils
 Imports ObneDor.Fw.Base
 Imports ObneDor.SelneRix.Data
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 ''' <summary>
 ''' This form has the service-case grid on top and tabs below it for the selected case's related
 ''' records.
@@ -94,11 +94,11 @@ Public Class GridPripadServis
         End If
         Dim im_UoW As New UnitOfWorkSelneRix(AplikaciaData)
         ' Only cases of type ServisnyPripad are loaded into the main grid.
-        MainCollection = New XPServerCollectionSourceSun(im_UoW, GetType(tPripad), CriteriaOperator.Parse("Typ=?", eTypPripadu.ServisnyPripad), False)
+        MainCollection = New XPServerCollectionSourceSun(im_UoW, GetType(tPripad), CriteriaOperator.Parse("Typ=?", eTypPripadu.Servis), False)
 
         ' The designer leaves Typ as ProjektOsobna, so it is overridden here. It must be set
         ' before TypLayout, which copies it.
-        UPanelGridProjekt.Typ = eTypPripadu.ServisnyPripad
+        UPanelGridProjekt.Typ = eTypPripadu.Servis
         UPanelGridProjekt.JeGlobalny = False
         UPanelGridProjekt.TypLayout = UPanelGridProjekt.Typ
         ' This is the form that opens a row. The NovyVzhladPripadyFormulare setting switches it

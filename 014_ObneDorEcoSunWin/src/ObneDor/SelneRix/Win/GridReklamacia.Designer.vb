@@ -1,5 +1,5 @@
 Imports ObneDor.EcoSun.Win
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class GridReklamacia
     Inherits ObneDor.Fw.Win.bXtraForm
@@ -26,7 +26,7 @@ Partial Class GridReklamacia
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.UPanelGridPrilohy = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
-        Me.UPanelGridUlohy = New ObneDor.SelneRix.Win.uPanelGridUloha()
+        Me.UPanelGridUlohy = New ObneDor.EcoSun.Win.uPanelGridUloha()
         Me.RTFpanelPoznamka = New ObneDor.Fw.Win.RTFpanel()
         Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()
@@ -37,7 +37,7 @@ Partial Class GridReklamacia
         Me.LayoutControlGroup3 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem3 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.SplitterItem1 = New ObneDor.Fw.Win.bSplitterItem()
-        Me.UPanelGridReklamacia = New ObneDor.SelneRix.Win.uPanelGridProjekt()
+        Me.UPanelGridReklamacia = New ObneDor.EcoSun.Win.uPanelGridProjekt()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.RepositoryItemComboBoxVyber, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -132,7 +132,7 @@ Partial Class GridReklamacia
         Me.UPanelGridUlohy.SchovavatZalozku = True
         Me.UPanelGridUlohy.Size = New System.Drawing.Size(766, 212)
         Me.UPanelGridUlohy.TabIndex = 6
-        Me.UPanelGridUlohy.Typ = ObneDor.SelneRix.Data.eTypPripadu.FAkumulovany
+        Me.UPanelGridUlohy.Typ = ObneDor.EcoSun.Data.eTypPripadu.Reklamácia
         Me.UPanelGridUlohy.Uow = Nothing
         '
         'RTFpanelPoznamka
@@ -260,7 +260,7 @@ Partial Class GridReklamacia
         Me.UPanelGridReklamacia.SchovavatZalozku = True
         Me.UPanelGridReklamacia.Size = New System.Drawing.Size(774, 292)
         Me.UPanelGridReklamacia.TabIndex = 8
-        Me.UPanelGridReklamacia.Typ = ObneDor.SelneRix.Data.eTypPripadu.FAkumulovany
+        Me.UPanelGridReklamacia.Typ = ObneDor.EcoSun.Data.eTypPripadu.Reklamácia
         Me.UPanelGridReklamacia.Uow = Nothing
         '
         'LayoutControlItem1
@@ -307,12 +307,12 @@ Partial Class GridReklamacia
     Friend WithEvents RTFpanelPoznamka As ObneDor.Fw.Win.RTFpanel
     Friend WithEvents LayoutControlGroup4 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents UPanelGridUlohy As ObneDor.SelneRix.Win.uPanelGridUloha
+    Friend WithEvents UPanelGridUlohy As ObneDor.EcoSun.Win.uPanelGridUloha
     Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents UPanelGridPrilohy As ObneDor.SelneRix.Win.uPanelGridFileSelneRix
     Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-    Friend WithEvents UPanelGridReklamacia As ObneDor.SelneRix.Win.uPanelGridProjekt
+    Friend WithEvents UPanelGridReklamacia As ObneDor.EcoSun.Win.uPanelGridProjekt
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
 End Class
 

@@ -14,7 +14,7 @@ Imports DevExpress.XtraLayout
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Repository
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class GridReklamacia
     Inherits bXtraForm
 
@@ -42,10 +42,10 @@ Public Class GridReklamacia
     Private Sub GridUloha_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim uow As UnitOfWorkSelneRix = New UnitOfWorkSelneRix(AplikaciaData)
         Dim oXPCollectionSource As XPServerCollectionSourceSun
-        oXPCollectionSource = New XPServerCollectionSourceSun(uow, GetType(tPripad), CriteriaOperator.Parse("Typ=?", eTypPripadu.Reklamacia), False)
+        oXPCollectionSource = New XPServerCollectionSourceSun(uow, GetType(tPripad), CriteriaOperator.Parse("Typ=?", eTypPripadu.Reklamácia), False)
 
 
-        UPanelGridReklamacia.Typ = eTypPripadu.Reklamacia
+        UPanelGridReklamacia.Typ = eTypPripadu.Reklamácia
         ' TypLayout is copied from Typ, so Typ must be assigned first.
         UPanelGridReklamacia.TypLayout = UPanelGridReklamacia.Typ
         UPanelGridReklamacia.InitAsParent(oXPCollectionSource, GetType(EditProjekt), AplikaciaWin)

@@ -1,5 +1,5 @@
 Imports ObneDor.EcoSun.Win
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class GridSaldoPol
     Inherits bXtraFormSelneRix
@@ -25,7 +25,7 @@ Partial Class GridSaldoPol
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridSaldoPol))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
-        Me.UPanelGridSaldo = New ObneDor.SelneRix.Win.uPanelGridSaldoPol()
+        Me.UPanelGridSaldo = New ObneDor.EcoSun.Win.uPanelGridSaldoPol()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BLayoutControl1.SuspendLayout()

@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Win
 Imports DevExpress.Data.Filtering
 Imports ObneDor.Fw.Win
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 ''' <exclude />
 Public Class GridSaldoPol
     Inherits bXtraFormSelneRix
@@ -24,7 +24,7 @@ Public Class GridSaldoPol
 
     End Sub
 
-    Public Sub New(lAplikaciaWin As AplikaciaWin, pDataSource As ObneDor.Fw.Data.XPCollectionSun(Of ObneDor.SelneRix.Data.tSaldoPol))
+    Public Sub New(lAplikaciaWin As AplikaciaWin, pDataSource As ObneDor.Fw.Data.XPCollectionSun(Of ObneDor.EcoSun.Data.tSaldoPol))
         MyBase.New(lAplikaciaWin)
         ' Toto volanie vyzaduje Windows Form Designer.
         InitializeComponent()

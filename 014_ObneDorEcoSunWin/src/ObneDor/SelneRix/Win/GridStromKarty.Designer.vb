@@ -26,7 +26,7 @@ Partial Class GridStromKarty
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridStromKarty))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelStromKarty1 = New ObneDor.SelneRix.Win.uPanelStromKarty()
+        Me.UPanelStromKarty1 = New ObneDor.EcoSun.Win.uPanelStromKarty()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.BLayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -1,5 +1,5 @@
 Imports ObneDor.EcoSun.Win
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class GridZakazka
     Inherits ObneDor.Fw.Win.bXtraForm
@@ -26,8 +26,8 @@ Partial Class GridZakazka
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.RtFpanelPoznamka = New ObneDor.Fw.Win.RTFpanel()
-        Me.UPanelGridProjekt = New ObneDor.SelneRix.Win.uPanelGridProjekt()
-        Me.UPanelGridProjekty = New ObneDor.SelneRix.Win.uPanelGridProjekt()
+        Me.UPanelGridProjekt = New ObneDor.EcoSun.Win.uPanelGridProjekt()
+        Me.UPanelGridProjekty = New ObneDor.EcoSun.Win.uPanelGridProjekt()
         Me.PanelGridPrilohy = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()
@@ -41,9 +41,9 @@ Partial Class GridZakazka
         Me.LayoutControlItem6 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.SplitterItem1 = New ObneDor.Fw.Win.bSplitterItem()
         Me.LayoutControlItem7 = New ObneDor.Fw.Win.bLayoutControlItem()
-        Me.UPanelOrganizaciaTree1 = New ObneDor.SelneRix.Win.uPanelOrganizaciaTree()
+        Me.UPanelOrganizaciaTree1 = New ObneDor.EcoSun.Win.uPanelOrganizaciaTree()
         Me.LayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()
-        Me.PanelGridUlohy = New ObneDor.SelneRix.Win.uPanelGridUloha()
+        Me.PanelGridUlohy = New ObneDor.EcoSun.Win.uPanelGridUloha()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.RepositoryItemComboBoxVyber, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -110,7 +110,7 @@ Partial Class GridZakazka
         Me.UPanelGridProjekt.RokVisible = False
         Me.UPanelGridProjekt.SchovavatTooBar = False
         Me.UPanelGridProjekt.SchovavatZalozku = True
-        Me.UPanelGridProjekt.Typ = ObneDor.SelneRix.Data.eTypPripadu.Undefined
+        Me.UPanelGridProjekt.Typ = ObneDor.EcoSun.Data.eTypPripadu.Nič
         Me.UPanelGridProjekt.Uow = Nothing
         '
         'UPanelGridProjekty
@@ -131,7 +131,7 @@ Partial Class GridZakazka
         Me.UPanelGridProjekty.RokVisible = False
         Me.UPanelGridProjekty.SchovavatTooBar = False
         Me.UPanelGridProjekty.SchovavatZalozku = True
-        Me.UPanelGridProjekty.Typ = ObneDor.SelneRix.Data.eTypPripadu.Undefined
+        Me.UPanelGridProjekty.Typ = ObneDor.EcoSun.Data.eTypPripadu.Nič
         Me.UPanelGridProjekty.Uow = Nothing
         '
         'PanelGridPrilohy
@@ -318,7 +318,7 @@ Partial Class GridZakazka
         Me.PanelGridUlohy.RokVisible = False
         Me.PanelGridUlohy.SchovavatTooBar = False
         Me.PanelGridUlohy.SchovavatZalozku = True
-        Me.PanelGridUlohy.Typ = ObneDor.SelneRix.Data.eTypPripadu.Undefined
+        Me.PanelGridUlohy.Typ = ObneDor.EcoSun.Data.eTypPripadu.Nič
         Me.PanelGridUlohy.Uow = Nothing
         '
         'LayoutControlItem1

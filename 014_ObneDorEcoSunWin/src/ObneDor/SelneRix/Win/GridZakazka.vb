@@ -17,7 +17,7 @@ Imports DevExpress.XtraScheduler
 Imports DevExpress.XtraGrid.Views.Base
 Imports ObneDor.Fw.Base
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class GridZakazka
     Inherits bXtraForm
     ''' <summary>
@@ -46,8 +46,8 @@ Public Class GridZakazka
     End Sub
     Private Sub GridUloha_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim lUow As UnitOfWorkSelneRix = New UnitOfWorkSelneRix(Me.AplikaciaData)
-        Dim SourceProjekt As New XPServerCollectionSourceSun(lUow, GetType(tPripad), DevExpress.Data.Filtering.CriteriaOperator.Parse("Typ=?", eTypPripadu.Zakazka), False)
-        UPanelGridProjekt.Typ = eTypPripadu.Zakazka
+        Dim SourceProjekt As New XPServerCollectionSourceSun(lUow, GetType(tPripad), DevExpress.Data.Filtering.CriteriaOperator.Parse("Typ=?", eTypPripadu.Zákazka), False)
+        UPanelGridProjekt.Typ = eTypPripadu.Zákazka
         ' TypLayout holds the enum's numeric value as text.
         UPanelGridProjekt.TypLayout = CStr(CInt(UPanelGridProjekt.Typ))
         Me.UPanelGridProjekt.InitAsParent(SourceProjekt, GetType(EditProjekt), AplikaciaWin, False, False)
