@@ -151,8 +151,6 @@ Partial Public Class EditSaldoUhrada
 
     End Function
 
-    Private Delegate Function PrepUhradyInvokeDelegate() As Boolean
-
     Private Sub BCalcEditUhradaCM_Validated(sender As Object, e As EventArgs) Handles BCalcEditUhradaCM.Validated
         If Loaded Then
             ZdrojPrepoctuCM = eZdrojPrepoctuCM.UhradaCM
@@ -370,7 +368,7 @@ Partial Public Class EditSaldoUhrada
 
     Private Sub AktualizujKR()
         If EditSaldo?.CudziaMena Then
-            If (EditSaldo?.Typ = eTypNorritec.Pohladavka OrElse EditSaldo?.Typ = eTypNorritec.Zavazok) Then
+            If (EditSaldo?.Typ = eTypNorritec.Pohľadávky OrElse EditSaldo?.Typ = eTypNorritec.Záväzky) Then
                 dwn.AktualizujKR(FormShown)
             End If
         End If
@@ -421,7 +419,7 @@ Partial Public Class EditSaldoUhrada
             dwn.CisloDokladu = If(dokladPe.Typ.BezhotovostnaPlatba AndAlso DokladPol IsNot Nothing, DokladPol.CisloDokladu, dokladPe.CisloFa)
             ' A new payment here defaults to cash.
             If EditMod = EditMod.Insert Then
-                dwn.FormaUhrady = eFormaUhrady.Hotovost
+                dwn.FormaUhrady = eFormaUhrady.HOT
             End If
             BLookUpEditDruh.Enabled = False
             BTextEditCisloUhrady.Enabled = False
@@ -437,10 +435,5 @@ Partial Public Class EditSaldoUhrada
             End If
         End If
     End Sub
-
-    Private Enum eZdrojPrepoctuCM
-        UhradaCM
-        Nič
-    End Enum
 
 End Class

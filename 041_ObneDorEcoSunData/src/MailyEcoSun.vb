@@ -25,6 +25,9 @@ Public NotInheritable Class MailyEcoSun
     ''' <summary>The .eml copy of the last mail sent (empty when copies are not kept).</summary>
     Public Shared Property SuborEml As String = String.Empty
 
+    ''' <summary>The address the last test mail went to (offered again by the next test).</summary>
+    Public Shared Property PoslednaPouzitaTestMailAdresa As String = String.Empty
+
     ''' <summary>
     ''' Reads the mail settings of the data's current user. Returns False when no SMTP server is set.
     ''' </summary>
@@ -52,6 +55,7 @@ Public NotInheritable Class MailyEcoSun
             _skrytaAdresa = If(u.MailyPouziSkrytuAdresu, u.MailySkrytaAdresa, String.Empty)
         End If
         _ulozitDo = If(u.MailyUlozit, u.MailyAdresar, String.Empty)
+        _nastavenia = u
         Return Not String.IsNullOrEmpty(_server)
     End Function
 
@@ -142,6 +146,7 @@ Public NotInheritable Class MailyEcoSun
         For Each a In Adresy(pSkrytaKopia) : sprava.Bcc.Add(a) : Next
         For Each a In Adresy(_skrytaAdresa) : sprava.Bcc.Add(a) : Next
         sprava.Subject = If(pPredmet, String.Empty)
+        sprava.Priority = mailImportance
         Select Case pFormat
             Case eMailyFormatTela.Html
                 sprava.Body = If(pTelo, String.Empty)
