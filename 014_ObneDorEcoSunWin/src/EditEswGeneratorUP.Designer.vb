@@ -163,7 +163,7 @@ Partial Class EditEswGeneratorUP
         Me.UPanelGridEswModuly1.filteringUIContext = Nothing
         Me.UPanelGridEswModuly1.FormatColumnsDict = Nothing
         Me.UPanelGridEswModuly1.GridID = Nothing
-        Me.UPanelGridEswModuly1.GridStatusBar = ObneDor.Fw.Win.eUPanelGridGridStatusBar.Nie
+        Me.UPanelGridEswModuly1.GridStatusBar = ObneDor.Fw.Win.Moznosti.Skryt
         Me.UPanelGridEswModuly1.IsLinqDatasource = False
         Me.UPanelGridEswModuly1.jePrezeraciMod = False
         Me.UPanelGridEswModuly1.LinqIFSource = Nothing
@@ -210,7 +210,7 @@ Partial Class EditEswGeneratorUP
         Me.UPanelGridFA.filteringUIContext = Nothing
         Me.UPanelGridFA.FormatColumnsDict = Nothing
         Me.UPanelGridFA.GridID = Nothing
-        Me.UPanelGridFA.GridStatusBar = ObneDor.Fw.Win.eUPanelGridGridStatusBar.Nie
+        Me.UPanelGridFA.GridStatusBar = ObneDor.Fw.Win.Moznosti.Skryt
         Me.UPanelGridFA.IsLinqDatasource = False
         Me.UPanelGridFA.jePrezeraciMod = False
         Me.UPanelGridFA.LinqIFSource = Nothing

@@ -291,7 +291,7 @@ Partial Public Class EditOsoba
         Me.UPanelCisla.filteringUIContext = Nothing
         Me.UPanelCisla.FormatColumnsDict = Nothing
         Me.UPanelCisla.GridID = Nothing
-        Me.UPanelCisla.GridStatusBar = DevExpress.XtraGrid.Views.Base.GridStatusBarMode.Auto
+        Me.UPanelCisla.GridStatusBar = ObneDor.Fw.Win.Moznosti.Predvolene
         Me.UPanelCisla.IsLinqDatasource = False
         Me.UPanelCisla.jePrezeraciMod = False
         Me.UPanelCisla.LinqIFSource = Nothing
@@ -339,7 +339,7 @@ Partial Public Class EditOsoba
         Me.UPanelAdresy.filteringUIContext = Nothing
         Me.UPanelAdresy.FormatColumnsDict = Nothing
         Me.UPanelAdresy.GridID = Nothing
-        Me.UPanelAdresy.GridStatusBar = DevExpress.XtraGrid.Views.Base.GridStatusBarMode.Auto
+        Me.UPanelAdresy.GridStatusBar = ObneDor.Fw.Win.Moznosti.Predvolene
         Me.UPanelAdresy.IsLinqDatasource = False
         Me.UPanelAdresy.jePrezeraciMod = False
         Me.UPanelAdresy.LinqIFSource = Nothing

@@ -53,7 +53,7 @@ Partial Class GridBiPrehlady
         Me.UPanelGridBI.filteringUIContext = Nothing
         Me.UPanelGridBI.FormatColumnsDict = Nothing
         Me.UPanelGridBI.GridID = Nothing
-        Me.UPanelGridBI.GridStatusBar = ObneDor.Fw.Win.eGridStatusBar.Show
+        Me.UPanelGridBI.GridStatusBar = ObneDor.Fw.Win.Moznosti.Zobrazit
         Me.UPanelGridBI.IsLinqDatasource = False
         Me.UPanelGridBI.jePrezeraciMod = False
         Me.UPanelGridBI.LinqIFSource = Nothing

@@ -78,7 +78,7 @@ Partial Class GridEswGeneratorUP
         Me.UPanelGridEswGeneratorUP.filteringUIContext = Nothing
         Me.UPanelGridEswGeneratorUP.FormatColumnsDict = Nothing
         Me.UPanelGridEswGeneratorUP.GridID = Nothing
-        Me.UPanelGridEswGeneratorUP.GridStatusBar = ObneDor.Fw.Win.HideTypeStatusBarGrid.NoHide
+        Me.UPanelGridEswGeneratorUP.GridStatusBar = ObneDor.Fw.Win.Moznosti.Zobrazit
         Me.UPanelGridEswGeneratorUP.IsLinqDatasource = False
         Me.UPanelGridEswGeneratorUP.jePrezeraciMod = False
         Me.UPanelGridEswGeneratorUP.LinqIFSource = Nothing
@@ -135,7 +135,7 @@ Partial Class GridEswGeneratorUP
         Me.UPanelGridEswModuly1.filteringUIContext = Nothing
         Me.UPanelGridEswModuly1.FormatColumnsDict = Nothing
         Me.UPanelGridEswModuly1.GridID = Nothing
-        Me.UPanelGridEswModuly1.GridStatusBar = ObneDor.Fw.Win.HideTypeStatusBarGrid.NoHide
+        Me.UPanelGridEswModuly1.GridStatusBar = ObneDor.Fw.Win.Moznosti.Zobrazit
         Me.UPanelGridEswModuly1.IsLinqDatasource = False
         Me.UPanelGridEswModuly1.jePrezeraciMod = False
         Me.UPanelGridEswModuly1.LinqIFSource = Nothing
@@ -218,7 +218,7 @@ Partial Class GridEswGeneratorUP
         Me.UPanelGridFA.filteringUIContext = Nothing
         Me.UPanelGridFA.FormatColumnsDict = Nothing
         Me.UPanelGridFA.GridID = Nothing
-        Me.UPanelGridFA.GridStatusBar = ObneDor.Fw.Win.HideTypeStatusBarGrid.NoHide
+        Me.UPanelGridFA.GridStatusBar = ObneDor.Fw.Win.Moznosti.Zobrazit
         Me.UPanelGridFA.IsLinqDatasource = False
         Me.UPanelGridFA.jePrezeraciMod = False
         Me.UPanelGridFA.LinqIFSource = Nothing

@@ -53,7 +53,7 @@ Partial Class GridOoppSkupina
         Me.uPanelGridOoppKarta.filteringUIContext = Nothing
         Me.uPanelGridOoppKarta.FormatColumnsDict = Nothing
         Me.uPanelGridOoppKarta.GridID = Nothing
-        Me.uPanelGridOoppKarta.GridStatusBar = ObneDor.Fw.Win.eGridStatusBar.Defaultny
+        Me.uPanelGridOoppKarta.GridStatusBar = ObneDor.Fw.Win.Moznosti.Predvolene
         Me.uPanelGridOoppKarta.IsLinqDatasource = False
         Me.uPanelGridOoppKarta.jePrezeraciMod = False
         Me.uPanelGridOoppKarta.LinqIFSource = Nothing

@@ -133,7 +133,7 @@ Partial Class GridProjekt
         UPanelGridZasahy.filteringUIContext = Nothing
         UPanelGridZasahy.FormatColumnsDict = Nothing
         UPanelGridZasahy.GridID = Nothing
-        UPanelGridZasahy.GridStatusBar = Fw.Win.EnumGridStatusBar.None
+        UPanelGridZasahy.GridStatusBar = Fw.Win.Moznosti.Skryt
         UPanelGridZasahy.IsLinqDatasource = False
         UPanelGridZasahy.jePrezeraciMod = False
         UPanelGridZasahy.LinqIFSource = Nothing
@@ -177,7 +177,7 @@ Partial Class GridProjekt
         UPanelGridUcastnici.filteringUIContext = Nothing
         UPanelGridUcastnici.FormatColumnsDict = Nothing
         UPanelGridUcastnici.GridID = Nothing
-        UPanelGridUcastnici.GridStatusBar = Fw.Win.EnumGridStatusBar.None
+        UPanelGridUcastnici.GridStatusBar = Fw.Win.Moznosti.Skryt
         UPanelGridUcastnici.IsLinqDatasource = False
         UPanelGridUcastnici.jePrezeraciMod = False
         UPanelGridUcastnici.LinqIFSource = Nothing
@@ -227,7 +227,7 @@ Partial Class GridProjekt
         UPanelGridPosta1.filteringUIContext = Nothing
         UPanelGridPosta1.FormatColumnsDict = Nothing
         UPanelGridPosta1.GridID = Nothing
-        UPanelGridPosta1.GridStatusBar = Fw.Win.EnumGridStatusBar.None
+        UPanelGridPosta1.GridStatusBar = Fw.Win.Moznosti.Skryt
         UPanelGridPosta1.IsLinqDatasource = False
         UPanelGridPosta1.jePrezeraciMod = False
         UPanelGridPosta1.LinqIFSource = Nothing
@@ -278,7 +278,7 @@ Partial Class GridProjekt
         PanelGridPrilohy.filteringUIContext = Nothing
         PanelGridPrilohy.FormatColumnsDict = Nothing
         PanelGridPrilohy.GridID = Nothing
-        PanelGridPrilohy.GridStatusBar = Fw.Win.EnumGridStatusBar.None
+        PanelGridPrilohy.GridStatusBar = Fw.Win.Moznosti.Skryt
         PanelGridPrilohy.IsLinqDatasource = False
         PanelGridPrilohy.jePrezeraciMod = False
         PanelGridPrilohy.LinqIFSource = Nothing
@@ -331,7 +331,7 @@ Partial Class GridProjekt
         UPanelGridPraca1.filteringUIContext = Nothing
         UPanelGridPraca1.FormatColumnsDict = Nothing
         UPanelGridPraca1.GridID = Nothing
-        UPanelGridPraca1.GridStatusBar = Fw.Win.EnumGridStatusBar.None
+        UPanelGridPraca1.GridStatusBar = Fw.Win.Moznosti.Skryt
         UPanelGridPraca1.IsLinqDatasource = False
         UPanelGridPraca1.jePrezeraciMod = False
         UPanelGridPraca1.LinqIFSource = Nothing
@@ -375,7 +375,7 @@ Partial Class GridProjekt
         PanelGridUlohy.filteringUIContext = Nothing
         PanelGridUlohy.FormatColumnsDict = Nothing
         PanelGridUlohy.GridID = Nothing
-        PanelGridUlohy.GridStatusBar = Fw.Win.EnumGridStatusBar.None
+        PanelGridUlohy.GridStatusBar = Fw.Win.Moznosti.Skryt
         PanelGridUlohy.IsLinqDatasource = False
         PanelGridUlohy.jePrezeraciMod = False
         PanelGridUlohy.LinqIFSource = Nothing
@@ -420,7 +420,7 @@ Partial Class GridProjekt
         PanelGridDennik.filteringUIContext = Nothing
         PanelGridDennik.FormatColumnsDict = Nothing
         PanelGridDennik.GridID = Nothing
-        PanelGridDennik.GridStatusBar = Fw.Win.EnumGridStatusBar.None
+        PanelGridDennik.GridStatusBar = Fw.Win.Moznosti.Skryt
         PanelGridDennik.IsLinqDatasource = False
         PanelGridDennik.jePrezeraciMod = False
         PanelGridDennik.LinqIFSource = Nothing
@@ -465,7 +465,7 @@ Partial Class GridProjekt
         UPanelGridProjekty.filteringUIContext = Nothing
         UPanelGridProjekty.FormatColumnsDict = Nothing
         UPanelGridProjekty.GridID = Nothing
-        UPanelGridProjekty.GridStatusBar = Fw.Win.EnumGridStatusBar.None
+        UPanelGridProjekty.GridStatusBar = Fw.Win.Moznosti.Skryt
         UPanelGridProjekty.IsLinqDatasource = False
         UPanelGridProjekty.jePrezeraciMod = False
         UPanelGridProjekty.LinqIFSource = Nothing
@@ -510,7 +510,7 @@ Partial Class GridProjekt
         UPanelGridProjekt.filteringUIContext = Nothing
         UPanelGridProjekt.FormatColumnsDict = Nothing
         UPanelGridProjekt.GridID = Nothing
-        UPanelGridProjekt.GridStatusBar = Fw.Win.EnumGridStatusBar.None
+        UPanelGridProjekt.GridStatusBar = Fw.Win.Moznosti.Skryt
         UPanelGridProjekt.IsLinqDatasource = False
         UPanelGridProjekt.jePrezeraciMod = False
         UPanelGridProjekt.LinqIFSource = Nothing

@@ -52,7 +52,7 @@ Partial Class GridTypDokladu
         Me.UPanelGridEcoSunCiselnikTypDokladu.filteringUIContext = Nothing
         Me.UPanelGridEcoSunCiselnikTypDokladu.FormatColumnsDict = Nothing
         Me.UPanelGridEcoSunCiselnikTypDokladu.GridID = Nothing
-        Me.UPanelGridEcoSunCiselnikTypDokladu.GridStatusBar = ObneDor.Fw.Win.eGridStatusBar.Hide
+        Me.UPanelGridEcoSunCiselnikTypDokladu.GridStatusBar = ObneDor.Fw.Win.Moznosti.Skryt
         Me.UPanelGridEcoSunCiselnikTypDokladu.IsLinqDatasource = False
         Me.UPanelGridEcoSunCiselnikTypDokladu.jePrezeraciMod = False
         Me.UPanelGridEcoSunCiselnikTypDokladu.LinqIFSource = Nothing

@@ -63,7 +63,7 @@ Partial Class GridOsvedcenieOsoba
         Me.UPanelGridOsvedcenieOsoba1.filteringUIContext = Nothing
         Me.UPanelGridOsvedcenieOsoba1.FormatColumnsDict = Nothing
         Me.UPanelGridOsvedcenieOsoba1.GridID = Nothing
-        Me.UPanelGridOsvedcenieOsoba1.GridStatusBar = CType(0, ObneDor.Fw.Win.eGridStatusBar)
+        Me.UPanelGridOsvedcenieOsoba1.GridStatusBar = CType(0, ObneDor.Fw.Win.Moznosti)
         Me.UPanelGridOsvedcenieOsoba1.IsLinqDatasource = False
         Me.UPanelGridOsvedcenieOsoba1.jePrezeraciMod = False
         Me.UPanelGridOsvedcenieOsoba1.LinqIFSource = Nothing
