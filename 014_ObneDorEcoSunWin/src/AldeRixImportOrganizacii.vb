@@ -92,12 +92,12 @@ Public Class AldeRixImportOrganizacii
                     ' Nezdosoba wins over Fyzos. Fyzos "N" gives Firma; any other value, including
                     ' empty, gives Osoba.
                     If hlavrec.Item("Nezdosoba").ToString().Trim() = "True" Then        'nezdrojová osoba
-                        organizacia.PravnySubjekt = Data.EnumPravnySubjekt.NezdrojovaOsoba
+                        organizacia.PravnySubjekt = Data.EnumPravnySubjekt.NezdanOsoba_Obcan
                     Else
                         If hlavrec.Item("Fyzos").ToString() = "N" Then
-                            organizacia.PravnySubjekt = Data.EnumPravnySubjekt.Firma
+                            organizacia.PravnySubjekt = Data.EnumPravnySubjekt.Právnický
                         Else
-                            organizacia.PravnySubjekt = Data.EnumPravnySubjekt.Osoba
+                            organizacia.PravnySubjekt = Data.EnumPravnySubjekt.Fyzický
                         End If
                     End If
                     ' Relies on late-bound conversion to Boolean, so a DBNull value would throw
@@ -116,13 +116,13 @@ Public Class AldeRixImportOrganizacii
                             organizacia.TypPartnera = Data.EnumTypPartnera.Odberatel
                         Case "Z"
                             organizacia.TypPartnera = Data.EnumTypPartnera.Zdroj
-                            organizacia.PravnySubjekt = Data.EnumPravnySubjekt.Firma
+                            organizacia.PravnySubjekt = Data.EnumPravnySubjekt.Právnický
                         Case "C"
-                            organizacia.TypPartnera = Data.EnumTypPartnera.DodavatelOdberatel
+                            organizacia.TypPartnera = Data.EnumTypPartnera.Spolu
                         Case "N"
-                            organizacia.TypPartnera = Data.EnumTypPartnera.DodavatelOdberatel
+                            organizacia.TypPartnera = Data.EnumTypPartnera.Spolu
                         Case Else
-                            organizacia.TypPartnera = Data.EnumTypPartnera.DodavatelOdberatel
+                            organizacia.TypPartnera = Data.EnumTypPartnera.Spolu
                     End Select
                     Dim FakturacnaAdresa As Data.tAdresa
                     ' An existing billing address is reused, so a re-import updates it instead of

@@ -68,7 +68,7 @@ Partial Class ContainerPartnerZakaznik
         Me.UpanelPartneri1.SchovavatZalozku = False
         Me.UpanelPartneri1.Size = New System.Drawing.Size(288, 186)
         Me.UpanelPartneri1.TabIndex = 5
-        Me.UpanelPartneri1.Typ = ObneDor.EcoSun.Data.eTypDealZakaz.Dealer
+        Me.UpanelPartneri1.Typ = ObneDor.EcoSun.Data.eTypDealZakaz.Partner
         Me.UpanelPartneri1.Uow = Nothing
         '
         'UpanelZakaznici1
@@ -88,7 +88,7 @@ Partial Class ContainerPartnerZakaznik
         Me.UpanelZakaznici1.SchovavatZalozku = False
         Me.UpanelZakaznici1.Size = New System.Drawing.Size(283, 186)
         Me.UpanelZakaznici1.TabIndex = 4
-        Me.UpanelZakaznici1.Typ = ObneDor.EcoSun.Data.eTypDealZakaz.Dealer
+        Me.UpanelZakaznici1.Typ = ObneDor.EcoSun.Data.eTypDealZakaz.Partner
         Me.UpanelZakaznici1.Uow = Nothing
         '
         'LayoutControlGroupZP

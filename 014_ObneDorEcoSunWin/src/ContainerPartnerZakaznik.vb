@@ -11,11 +11,11 @@ Public Class ContainerPartnerZakaznik
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        UpanelPartneri1.Typ = eTypDealZakaz.Dealer
+        UpanelPartneri1.Typ = eTypDealZakaz.Partner
         UpanelPartneri1.AnotherAddEditHandler = True
         ' The designer sets this panel to Dealer. It is switched to Individual here so the two
         ' panels list different records.
-        UpanelZakaznici1.Typ = eTypDealZakaz.Individual
+        UpanelZakaznici1.Typ = eTypDealZakaz.Zákazník
         UpanelZakaznici1.AnotherAddEditHandler = True
 
     End Sub

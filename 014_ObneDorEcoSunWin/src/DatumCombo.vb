@@ -31,11 +31,11 @@ Public Class VyberTypNorritecHelper
         ' If Panel or oAplikaciaData is Nothing, the comparison yields Nothing and the If is
         ' false, so no type is hidden.
         If Panel?.oAplikaciaData?.AktualnyUzivatel.Pristup("PristupPohladavky") = ePristup.ZakazatPristup Then
-            lCriteriaPohladavka = CriteriaOperator.Parse("Typ<>?", CType(eTypNorritec.Pohladavka, Integer))
+            lCriteriaPohladavka = CriteriaOperator.Parse("Typ<>?", CType(eTypNorritec.Pohľadávky, Integer))
         End If
 
         If Panel?.oAplikaciaData?.AktualnyUzivatel.Pristup("PristupZavazky") = ePristup.ZakazatPristup Then
-            lCriteriaZavazok = CriteriaOperator.Parse("Typ<>?", CType(eTypNorritec.Zavazok, Integer))
+            lCriteriaZavazok = CriteriaOperator.Parse("Typ<>?", CType(eTypNorritec.Záväzky, Integer))
         End If
 
         Dim lKey As Integer = CInt(lToolbarComboItem.Kluc)
@@ -51,19 +51,19 @@ Public Class VyberTypNorritecHelper
                 Case -2, -1, 1, 2
                     CriteriaVyber = CriteriaOperator.Parse("Typ=?", lToolbarComboItem.Kluc)
                 Case 10
-                    CriteriaVyber = CriteriaOperator.Parse("Agenda=? and Typ=?", eSaldoAgenda.PohladavkyFaktura, eTypNorritec.Pohladavka)
+                    CriteriaVyber = CriteriaOperator.Parse("Agenda=? and Typ=?", eSaldoAgenda.FaktúryVystavené, eTypNorritec.Pohľadávky)
                 Case 11
-                    CriteriaVyber = CriteriaOperator.Parse("Agenda=? and Typ=?", eSaldoAgenda.PohladavkyIne, eTypNorritec.Pohladavka)
+                    CriteriaVyber = CriteriaOperator.Parse("Agenda=? and Typ=?", eSaldoAgenda.InéPohľadávky, eTypNorritec.Pohľadávky)
                 Case -10
                     ' Payable agendas are stored as the negated receivable agenda. For
                     ' example, key -10 filters Agenda = -PohladavkyFaktura and Typ = Zavazok.
-                    CriteriaVyber = CriteriaOperator.Parse("Agenda=? and Typ=?", CType(-eSaldoAgenda.PohladavkyFaktura, eSaldoAgenda), eTypNorritec.Zavazok)
+                    CriteriaVyber = CriteriaOperator.Parse("Agenda=? and Typ=?", CType(-eSaldoAgenda.FaktúryVystavené, eSaldoAgenda), eTypNorritec.Záväzky)
                 Case -11
-                    CriteriaVyber = CriteriaOperator.Parse("Agenda=? and Typ=?", CType(-eSaldoAgenda.PohladavkyIne, eSaldoAgenda), eTypNorritec.Zavazok)
+                    CriteriaVyber = CriteriaOperator.Parse("Agenda=? and Typ=?", CType(-eSaldoAgenda.InéPohľadávky, eSaldoAgenda), eTypNorritec.Záväzky)
                 Case 99
                     ' This uses "or", so a row with either an unknown agenda or an unknown
                     ' type is matched.
-                    CriteriaVyber = CriteriaOperator.Parse("Agenda=? or Typ=?", eSaldoAgenda.Neznama, eTypNorritec.Neznamy)
+                    CriteriaVyber = CriteriaOperator.Parse("Agenda=? or Typ=?", eSaldoAgenda.Nešpecifikované, eTypNorritec.Žiadne)
             End Select
         End If
 

@@ -49,7 +49,7 @@ Public Class EditAdresaOld : Inherits _frmEditDetail
 					EditObjectAdresa.Osoba = CType(ParentObject, tOrganizacia).HlavnaOsoba
 					' An organization with no name and no legal form yet is refused; Nepokracuj
 					' makes the Load handler close the form.
-					If (String.IsNullOrEmpty(EditObjectAdresa.Organizacia.Nazov)) And (EditObjectAdresa.Organizacia.PravnySubjekt = EnumPravnySubjekt.e_PS_nezadane) Then
+					If (String.IsNullOrEmpty(EditObjectAdresa.Organizacia.Nazov)) And (EditObjectAdresa.Organizacia.PravnySubjekt = EnumPravnySubjekt.Nezaradený) Then
 						MessageBox.Show(My.Resources.Pro_EditAdresaOld_NajskorTrebaZadatOrganizaciu, My.Resources.Pro_EditAdresaOld_Upozornenie)
 						Me.Nepokracuj = True
 					End If

@@ -51,17 +51,17 @@ Public Class EditDefiniciaPrehliadkyUTZ
         ' Exact type match, so a subclass matches no branch and keeps the DruhUtz filter set in
         ' InitProperties.
         If CType(ParentObject, Object).GetType() Is GetType(tUtzZariadenieDopravne) Then
-            NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka, True, EnumDruhUTZ.DopravneZariadenie)
+            NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka, True, EnumDruhUTZ.Dopravné)
         ElseIf CType(ParentObject, Object).GetType() Is GetType(tUtzZariadenieElektricke) Then
-            NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka, True, EnumDruhUTZ.ElektrickeZariadenie)
+            NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka, True, EnumDruhUTZ.Elektrické)
         ElseIf CType(ParentObject, Object).GetType() Is GetType(tUtzZariadeniePlynove) Then
-            NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka, True, EnumDruhUTZ.PlynoveZariadenie)
+            NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka, True, EnumDruhUTZ.Plynové)
         ElseIf CType(ParentObject, Object).GetType() Is GetType(tVtzZariadenieTlakove) Then
-            NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka, True, EnumDruhUTZ.TlakoveZariadenie)
+            NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka, True, EnumDruhUTZ.Tlakové)
         ElseIf CType(ParentObject, Object).GetType() Is GetType(tVtzZariadenieZdvihacie) Then
-            NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka, True, EnumDruhUTZ.ZdvihacieZariadenie)
+            NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka, True, EnumDruhUTZ.Zdvíhacie)
         ElseIf CType(ParentObject, Object).GetType() Is GetType(tUtzKontajner) Then
-            NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka, True, EnumDruhUTZ.Kontajner)
+            NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka, True, EnumDruhUTZ.Kontajnery)
         End If
     End Sub
 

@@ -138,10 +138,10 @@ Public Class EditDochadzka
 			' After a normal arrival, this proposes the departure for the same entry. After
 			' leaving for a break, it proposes returning from it. Otherwise the current choice is
 			' kept.
-			If pred.Druh = eDochadzkaDruh.Prichod And pred.Prerusenie.Typ = eDochadzkaTyp.Normal Then
+			If pred.Druh = eDochadzkaDruh.Príchod And pred.Prerusenie.Typ = eDochadzkaTyp.PrichodOdchod Then
 				BLookUpEditXnoPrerusenie.EditValue = DajPrerusenie(pred)
 			End If
-			If pred.Druh = eDochadzkaDruh.Odchod And pred.Prerusenie.Typ <> eDochadzkaTyp.Normal Then
+			If pred.Druh = eDochadzkaDruh.Odchod And pred.Prerusenie.Typ <> eDochadzkaTyp.PrichodOdchod Then
 				BLookUpEditXnoPrerusenie.EditValue = DajPrerusenie(pred)
 			End If
 
@@ -157,12 +157,12 @@ Public Class EditDochadzka
 
 	Private Function DajPreruseniePrichod() As Prerusenie
 		Dim ret = (From p In DajPrerusenia
-			Where p.Druh = eDochadzkaDruh.Prichod And p.Prerusenie.Typ = eDochadzkaTyp.Normal).FirstOrDefault
+			Where p.Druh = eDochadzkaDruh.Príchod And p.Prerusenie.Typ = eDochadzkaTyp.PrichodOdchod).FirstOrDefault
 		Return ret
 	End Function
 	Private Function DajPrerusenieOdchod() As Prerusenie
 		Dim ret = (From p In DajPrerusenia
-			Where p.Druh = eDochadzkaDruh.Odchod And p.Prerusenie.Typ = eDochadzkaTyp.Normal).FirstOrDefault
+			Where p.Druh = eDochadzkaDruh.Odchod And p.Prerusenie.Typ = eDochadzkaTyp.PrichodOdchod).FirstOrDefault
 		Return ret
 	End Function
 

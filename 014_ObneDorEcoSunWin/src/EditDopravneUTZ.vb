@@ -61,8 +61,8 @@ Public Class EditDopravneUTZ
 
         ' The kind is set before the bindings, and the group lookup below lists only groups of
         ' this same kind.
-        EditObjectZariadenie.DruhUtz = EnumDruhUTZ.eDopravne
-        oPomocnyObjekt = EnumDruhUTZ.eDopravne
+        EditObjectZariadenie.DruhUtz = EnumDruhUTZ.Dopravné
+        oPomocnyObjekt = EnumDruhUTZ.Dopravné
 
         ' The EAN editor is initialised against tZariadenie.EvidencneCislo before it is bound.
         BTextEditEANEvidencneCislo.Init(EditUnitOfWork, GetType(tZariadenie), NameOf(tZariadenie.EvidencneCislo))
@@ -70,7 +70,7 @@ Public Class EditDopravneUTZ
 
         BindXpoTextEdit(BTextEditNazov, "Nazov")
         BindXpoTextEdit(BTextEditVyrobneCislo, "SerioveCislo")
-        BindXpoLookup(BLookUpEditXnoSkupina, "SkupinaKod", New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaUtz), CriteriaOperator.Parse("DruhUtz = ?", EnumDruhUTZ.eDopravne)),
+        BindXpoLookup(BLookUpEditXnoSkupina, "SkupinaKod", New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaUtz), CriteriaOperator.Parse("DruhUtz = ?", EnumDruhUTZ.Dopravné)),
                  "SkupinaUtz!", {"SkupinaKod", "SkupinaNazov"})
         BindXpoDateEdit(BDateEditDatumZaradenia, "DatumZaradenia")
 

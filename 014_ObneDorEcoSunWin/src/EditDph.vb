@@ -61,9 +61,9 @@ Partial Public Class EditDph
                 Dim TypPohybuDPH As eDphPV
 
                 If CType(ParentObject, tDokladFenrevelShop).TpohPrijem Then
-                    TypPohybuDPH = eDphPV.Prijem
+                    TypPohybuDPH = eDphPV.Daň_na_vstupe
                 Else
-                    TypPohybuDPH = eDphPV.Vydaj
+                    TypPohybuDPH = eDphPV.Daň_na_výstupe
                 End If
                 If EditMod = EditMod.eNovy Then
                     EditObjectDPH.Organizacia = CType(ParentObject, tDokladFenrevelShop).Organizacia
@@ -96,7 +96,7 @@ Partial Public Class EditDph
         BindXpoCheckEdit(BCheckEditManualnaUprava, "ManualneUpravene")
         ' This check is not bound. It only mirrors whether CharakterPolozky is
         ' ServisDialnicnaZnamka, so toggling it never changes the object.
-        BCheckEditParagraf68.EditValue = EditObjectDPH.CharakterPolozky = eCharakterPolozkyDph.ServisDialnicnaZnamka
+        BCheckEditParagraf68.EditValue = EditObjectDPH.CharakterPolozky = eCharakterPolozkyDph.Dph68D
         BindXpoLookup(BLookUpEditDphSadzba, "Percento", New XPCollectionSun(EditUnitOfWork, GetType(tDphSadzba)), "DphSadzba!", {"Percento"})
         BLookUpEditDphSadzba.Init(EditUnitOfWork, DateEdit, EditCollection, EditObject, minSatznik)
         BindXpoLookupView(BLookUpEditDphPlnenie, "Kod", GetView(Of tDphPlnenie)(kriterium, Nothing), "DphPlnenie!", {"Kod", "Nazov", "PV"}, 0)
@@ -165,7 +165,7 @@ Partial Public Class EditDph
         BTextEditDoklad.EditValue = String.Format("{0} {1}", EditObjectDPH.AgendaDokladu, EditObjectDPH.CisloDokladu)
 
         If EditMod = EditMod.eNovy Then
-            EditObjectDPH.CharakterPolozky = eCharakterPolozkyDph.FaktPre
+            EditObjectDPH.CharakterPolozky = eCharakterPolozkyDph.Základná
             If TypeOf ParentObject Is tDokladFS Then
                 EditObjectDPH.DatumDanPln = CType(ParentObject, tDokladFS).DatumDanPln
                 ' A new line is linked to its parent document here. Its tax date is taken from the
@@ -186,7 +186,7 @@ Partial Public Class EditDph
         layManualnaUprava.ContentVisible = False
         ' Any character other than FaktPre locks the partner, date, amounts, rate and flags. Only
         ' FaktPre lines are edited here by hand, and new lines always start as FaktPre.
-        If Not EditObjectDPH.CharakterPolozky = eCharakterPolozkyDph.FaktPre Then
+        If Not EditObjectDPH.CharakterPolozky = eCharakterPolozkyDph.Základná Then
             BSearchLookUpEditOrganizacia.ReadOnly = True
             BDateEditDatum.ReadOnly = True
             BCalcEditZaklad.ReadOnly = True
@@ -250,7 +250,7 @@ Partial Public Class EditDph
         ' Derived fields are filled only on commit and only for FaktPre lines. Other characters
         ' are saved as they are.
         If Commit Then
-            If EditObjectDPH.CharakterPolozky = eCharakterPolozkyDph.FaktPre Then
+            If EditObjectDPH.CharakterPolozky = eCharakterPolozkyDph.Základná Then
                 If EditObjectDPH.DokladBase IsNot Nothing Then
                     ' The parent is recalculated with LenSumar set before the report values are
                     ' copied. Both branches copy the same values; only this recalculation differs.

@@ -66,7 +66,7 @@ Public Class EditDphSadzba
         ' Pushes the editor's pending value into the bound object. Without this, TypDph could
         ' still hold the previous type.
         BindingContext(EditCollection).EndCurrentEdit()
-        Dim bNulovaSadzba As Boolean = EditObjectSadzba.TypDph = Data.eDphTyp.Nulova
+        Dim bNulovaSadzba As Boolean = EditObjectSadzba.TypDph = Data.eDphTyp.Nulová
         If bNulovaSadzba Then
 
             EditObjectSadzba.Percento = 0D
@@ -88,7 +88,7 @@ Public Class EditDphSadzba
 
     Private Sub NastavPreZnizenuSadzbu()
         BindingContext(EditCollection).EndCurrentEdit()
-        Dim bZnizenaSadzba As Boolean = EditObjectSadzba.TypDph = Data.eDphTyp.Znizene
+        Dim bZnizenaSadzba As Boolean = EditObjectSadzba.TypDph = Data.eDphTyp.Znížená
         If bZnizenaSadzba Then
             LayDphUroven.Enabled = True
             If MyBase.EditMod <> EditDetailMode.Delete Then

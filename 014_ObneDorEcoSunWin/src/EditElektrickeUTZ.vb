@@ -51,15 +51,15 @@ Public Class EditElektrickeUTZ
 
         ' The kind is set before binding. The group lookup below lists only groups of this same
         ' kind.
-        CType(EditObject, tZariadenie).DruhUtz = EnumDruhUTZ.ZariadenieElektricke
-        oPomocnyObjekt = EnumDruhUTZ.ZariadenieElektricke
+        CType(EditObject, tZariadenie).DruhUtz = EnumDruhUTZ.Elektrické
+        oPomocnyObjekt = EnumDruhUTZ.Elektrické
 
         BTextEditEANEvidencneCislo.Init(EditUnitOfWork, GetType(tZariadenie), "EvidencneCislo")
         BindXpoTextEdit(BTextEditEANEvidencneCislo, "EvidencneCislo")
 
         BindXpoTextEdit(BTextEditNazov, "Nazov")
         BindXpoTextEdit(BTextEditVyrobneCislo, "SerioveCislo")
-        BindXpoLookup(BLookUpEditXnoSkupina, "SkupinaKod", New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaUtz), CriteriaOperator.Parse("DruhUtz = ?", New Object() {EnumDruhUTZ.ZariadenieElektricke})), "SkupinaUtz!", New String() {"SkupinaKod", "SkupinaNazov"})
+        BindXpoLookup(BLookUpEditXnoSkupina, "SkupinaKod", New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaUtz), CriteriaOperator.Parse("DruhUtz = ?", New Object() {EnumDruhUTZ.Elektrické})), "SkupinaUtz!", New String() {"SkupinaKod", "SkupinaNazov"})
 
         BindXpoDateEdit(BDateEditDatumZaradenia, "DatumZaradenia")
 

@@ -155,7 +155,7 @@ Public Class EditEmailListBox
         Dim lHlavnycriteria As DevExpress.Data.Filtering.CriteriaOperator
 
         ' Restricts the address lookup to email-type numbers.
-        lHlavnycriteria = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}.{1} = ?", "TypCisla", "TypID"), CInt(eTypCisla.emailove))
+        lHlavnycriteria = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}.{1} = ?", "TypCisla", "TypID"), CInt(eTypCisla.Mail))
 
         BindSearchLookUpEditLinq(BSearchLookUpEditOrganizacia, "Nazov", New QueryHelper(queryOrg, Nothing, "New(Oid)", "", ""), String.Empty, _
             New String() {tOrganizacia.Fields.IdOrganizacie.PropertyName, tOrganizacia.Fields.Nazov.PropertyName, tOrganizacia.Fields.ICO.PropertyName, "Mail.Cislo"}, Nothing, 0, 750)
@@ -179,7 +179,7 @@ Public Class EditEmailListBox
             ' list box is rebound.
             GetDs(DSEmaily)
 
-            NaplnDS(DSEmaily, lorganizacia.Maily, "Cislo", eTypKontaktInfo.Maily, True, False)
+            NaplnDS(DSEmaily, lorganizacia.Maily, "Cislo", eTypKontaktInfo.Eamil, True, False)
             NapojListBox(DSEmaily, BListBoxEmaily)
 
         End If
@@ -275,7 +275,7 @@ Public Class EditEmailListBox
         ' A valid address with no stored record keeps a Nothing value.
         e.IsValid = Retazce.IsMailAddressValid(e.Description)
         If e.IsValid And e.Value Is Nothing Then
-            Dim lKomunikkacneCislo As tKomunikacneCislo = DirectCast(oUnitofwork.FindObject(GetType(tKomunikacneCislo), DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? and {1}.{2} = ?", "Cislo", "TypCisla", "TypID"), e.Description, eTypCisla.emailove)), tKomunikacneCislo)
+            Dim lKomunikkacneCislo As tKomunikacneCislo = DirectCast(oUnitofwork.FindObject(GetType(tKomunikacneCislo), DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? and {1}.{2} = ?", "Cislo", "TypCisla", "TypID"), e.Description, eTypCisla.Mail)), tKomunikacneCislo)
 
             If lKomunikkacneCislo IsNot Nothing Then
                 e.Value = lKomunikkacneCislo
@@ -418,7 +418,7 @@ Public Class EditEmailListBox
             Dim lCheckItemValue As String = vv("name").ToString
             Dim Nasiel As Boolean = False
             ' Looked up by the displayed address text and email type, not by the row id.
-            Dim lObjektKomCislo As tKomunikacneCislo = DirectCast(EditUnitOfWork.FindObject(GetType(tKomunikacneCislo), DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? and {1}.{2} = ?", "Cislo", "TypCisla", "TypID"), lCheckItemValue, eTypCisla.emailove)), tKomunikacneCislo)
+            Dim lObjektKomCislo As tKomunikacneCislo = DirectCast(EditUnitOfWork.FindObject(GetType(tKomunikacneCislo), DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? and {1}.{2} = ?", "Cislo", "TypCisla", "TypID"), lCheckItemValue, eTypCisla.Mail)), tKomunikacneCislo)
 
             If lObjektKomCislo IsNot Nothing Then
                 ' 3.- zmeni sa selected samomzrejme

@@ -870,7 +870,7 @@ Public Class EditImportXLS2
         ' If EditObject is Nothing, the condition is false. Only new records get the default
         ' pridaj, and this runs on load and on every type change.
         If EditObject?.NovyZaznam Then
-            BImageComboBoxEditSposobImportu.EditValue = eSposobImportu.pridaj
+            BImageComboBoxEditSposobImportu.EditValue = eSposobImportu.IbaPridavat
         End If
     End Sub
 

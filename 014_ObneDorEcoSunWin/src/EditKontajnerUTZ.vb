@@ -45,8 +45,8 @@ Public Class EditKontajnerUTZ
 
         ' DruhUtz is set before the bindings. The Skupina lookup below lists only groups whose
         ' DruhUtz is Kontajner.
-        CType(Me.EditObject, tZariadenie).DruhUtz = EnumDruhUTZ.Kontajner
-        oPomocnyObjekt = EnumDruhUTZ.Kontajner
+        CType(Me.EditObject, tZariadenie).DruhUtz = EnumDruhUTZ.Kontajnery
+        oPomocnyObjekt = EnumDruhUTZ.Kontajnery
 
         Me.BTextEditEANEvidencneCislo.Init(EditUnitOfWork, GetType(tZariadenie), "EvidencneCislo")
 
@@ -54,7 +54,7 @@ Public Class EditKontajnerUTZ
         BindXpoTextEdit(Me.BTextEditNazov, "Nazov")
         BindXpoTextEdit(Me.BTextEditVyrobneCislo, "SerioveCislo")
         BindXpoLookup(Me.BLookUpEditXnoSkupina, "SkupinaKod",
-                    New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaUtz), CriteriaOperator.Parse("DruhUtz = ?", EnumDruhUTZ.Kontajner)), "SkupinaUtz!", New String() {"SkupinaKod", "SkupinaNazov"})
+                    New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaUtz), CriteriaOperator.Parse("DruhUtz = ?", EnumDruhUTZ.Kontajnery)), "SkupinaUtz!", New String() {"SkupinaKod", "SkupinaNazov"})
 
         BindXpoDateEdit(BDateEditDatumZaradenia, "DatumZaradenia")
 

@@ -61,7 +61,7 @@ Public Class EditKontaktUdajeListBox
 
 
             GetDs(DSEmaily)
-            If Not .Organizacia Is Nothing Then NaplnDS(DSEmaily, .Organizacia.Maily, "Cislo", eTypKontaktInfo.Email, True, False) 'mamUz=True lebo v Maily v Organizacii je uz ksetup nacitane
+            If Not .Organizacia Is Nothing Then NaplnDS(DSEmaily, .Organizacia.Maily, "Cislo", eTypKontaktInfo.Eamil, True, False) 'mamUz=True lebo v Maily v Organizacii je uz ksetup nacitane
             NapojListBox(DSEmaily, Me.BListBoxEmaily)
 
             GetDs(DSAdresy)
@@ -241,7 +241,7 @@ Public Class EditKontaktUdajeListBox
 
     Private Sub UlozZatvor()
         NaplnUdajZListBoxu(eTypKontaktInfo.Telefon, BListBoxTelefCisla)
-        NaplnUdajZListBoxu(eTypKontaktInfo.Email, BListBoxEmaily)
+        NaplnUdajZListBoxu(eTypKontaktInfo.Eamil, BListBoxEmaily)
         NaplnUdajZListBoxu(eTypKontaktInfo.Adresa, BListBoxAdresy)
 
         ' Without MozemCommit the changes stay uncommitted in the parent's session.

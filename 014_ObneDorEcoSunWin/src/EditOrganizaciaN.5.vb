@@ -125,10 +125,10 @@ Partial Class EditOrganizaciaN
         ' Only document types for the given movement type that are not marked invalid are offered.
         ' A null Neplatny counts as valid. The same filter is repeated for PE, OD and OV with
         ' their own movement types.
-        BindXpoLookupViewGuid(BLookUpEditTypVE, "KodNazov", GetView(Of tDokladTyp)(CriteriaOperator.Parse("TypPohybu.Tpoh=? and (isnull(Neplatny) OR Neplatny = False)", eTpoh.Prijemka), Nothing), "TypDokladuVE", {"KodNazov"}, 0)
-        BindXpoLookupViewGuid(BLookUpEditTypPE, "KodNazov", GetView(Of tDokladTyp)(CriteriaOperator.Parse("TypPohybu.Tpoh=? and (isnull(Neplatny) OR Neplatny = False)", eTpoh.PríjemkaEshop), Nothing), "TypDokladuPE", {"KodNazov"}, 0)
-        BindXpoLookupViewGuid(BLookUpEditTypOD, "KodNazov", GetView(Of tDokladTyp)(CriteriaOperator.Parse("TypPohybu.Tpoh=? and (isnull(Neplatny) OR Neplatny = False)", eTpoh.OdberaťelskaObjednávka), Nothing), "TypDokladuOD", {"KodNazov"}, 0)
-        BindXpoLookupViewGuid(BLookUpEditTypOV, "KodNazov", GetView(Of tDokladTyp)(CriteriaOperator.Parse("TypPohybu.Tpoh=? and (isnull(Neplatny) OR Neplatny = False)", eTpoh.OdberaťelskáVratka), Nothing), "TypDokladuOV", {"KodNazov"}, 0)
+        BindXpoLookupViewGuid(BLookUpEditTypVE, "KodNazov", GetView(Of tDokladTyp)(CriteriaOperator.Parse("TypPohybu.Tpoh=? and (isnull(Neplatny) OR Neplatny = False)", eTpoh.VE), Nothing), "TypDokladuVE", {"KodNazov"}, 0)
+        BindXpoLookupViewGuid(BLookUpEditTypPE, "KodNazov", GetView(Of tDokladTyp)(CriteriaOperator.Parse("TypPohybu.Tpoh=? and (isnull(Neplatny) OR Neplatny = False)", eTpoh.PE), Nothing), "TypDokladuPE", {"KodNazov"}, 0)
+        BindXpoLookupViewGuid(BLookUpEditTypOD, "KodNazov", GetView(Of tDokladTyp)(CriteriaOperator.Parse("TypPohybu.Tpoh=? and (isnull(Neplatny) OR Neplatny = False)", eTpoh.OD_PFV), Nothing), "TypDokladuOD", {"KodNazov"}, 0)
+        BindXpoLookupViewGuid(BLookUpEditTypOV, "KodNazov", GetView(Of tDokladTyp)(CriteriaOperator.Parse("TypPohybu.Tpoh=? and (isnull(Neplatny) OR Neplatny = False)", eTpoh.OV_PFD), Nothing), "TypDokladuOV", {"KodNazov"}, 0)
         BindImageComboBoxEditEnum(BLookUpEditDphVypocet, GetType(eDphVypocetOP), "DphVypocet", False)
 
         BindXpoLookup(BLookUpEditXnoHlBanUcet, "IBANformat", EditObjectOrganizacia.BankoveUcty, "HlavnyUcet!", "CisloUctu", "IBANformat", "BankUstav.Kod", "BankUstav.Skratka", "NeplatnyUcet")
@@ -143,11 +143,11 @@ Partial Class EditOrganizaciaN
         BindXpoLookupViewGuid(BLookUpEditXpcMena, "KodMeny", GetView(Of tMena)(Nothing, Nothing), "MenaNaDoklady", {"KodMeny", "Nazov"}, 0)
         BindXpoLookupView(BLookUpEditUcet, "Ucet", GetView(Of tUcetAnalytika)(DataSpolfunEcoSun.DajCriteriaAnalytUcet(), Nothing), $"{NameOf(tOrganizacia.Ucet)}!", {"Ucet", "Nazov"}, 0)
 
-        BindXpoLookupView(BLookUpEditXpcSchvalovanieFD, "Nazov", GetView(Of tWfsTyp)(CriteriaOperator.Parse($"{NameOf(tWfsTyp.Agenda)}=?", eWfsAgenda.Faktury), Nothing), $"{NameOf(tOrganizacia.TypWfsFD)}!", {"Nazov"}, 0)
+        BindXpoLookupView(BLookUpEditXpcSchvalovanieFD, "Nazov", GetView(Of tWfsTyp)(CriteriaOperator.Parse($"{NameOf(tWfsTyp.Agenda)}=?", eWfsAgenda.FaktúryDošlé), Nothing), $"{NameOf(tOrganizacia.TypWfsFD)}!", {"Nazov"}, 0)
 
         BindImageComboBoxEditEnum(BImageComboBoxEditFormaUhrady, GetType(eFormaUhradyOrg), "FormaUhrady", False)
         ' These payment forms stay in the enum but are not offered for a partner.
-        BImageComboBoxEditFormaUhrady.OdstranItem(eFormaUhradyOrg.Dobierka, eFormaUhradyOrg.Kurier, eFormaUhradyOrg.Sporo, eFormaUhradyOrg.VlastíZákazník)
+        BImageComboBoxEditFormaUhrady.OdstranItem(eFormaUhradyOrg.DOB, eFormaUhradyOrg.Kurier, eFormaUhradyOrg.Sporo, eFormaUhradyOrg.VlastíZákazník)
         BindXpoTextEdit(BCalcEditPercentoSkonta, "SkontoPercento")
         BindXpoTextEdit(BCalcEditPriUhradeXDni, "SkontoDni")
         BindImageComboBoxEditEnum(BImageComboBoxEditSkontoDatum, GetType(eSkontoDatum), "SkontoDatum", False)

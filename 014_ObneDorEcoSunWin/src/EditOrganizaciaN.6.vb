@@ -401,11 +401,11 @@ Partial Public Class EditOrganizaciaN
             ' On a new record a mandatory partner type or legal form starts as Nezadany rather
             ' than any preset value.
             If CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.TypPartneraPovinnyNaOrg Then
-                EditObjectOrganizacia.TypPartnera = EnumTypPartnera.Nezadany
+                EditObjectOrganizacia.TypPartnera = EnumTypPartnera.Nezaradený
             End If
 
             If CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.PravnySubjektPovinnyNaOrg Then
-                EditObjectOrganizacia.PravnySubjekt = EnumPravnySubjekt.Nezadany
+                EditObjectOrganizacia.PravnySubjekt = EnumPravnySubjekt.Nezaradený
             End If
         Else
             ' On an existing record the name editor's second button is hidden.
@@ -477,10 +477,10 @@ Partial Public Class EditOrganizaciaN
 
         If Not EditObjectOrganizacia.NekontrolovatICO Then
             ' An empty or whitespace ICO fits only Nezdanitelna.
-            If String.IsNullOrWhiteSpace(EditObjectOrganizacia.ICO) AndAlso EditObjectOrganizacia.PravnySubjekt <> EnumPravnySubjekt.Nezdanitelna Then
+            If String.IsNullOrWhiteSpace(EditObjectOrganizacia.ICO) AndAlso EditObjectOrganizacia.PravnySubjekt <> EnumPravnySubjekt.NezdanOsoba_Obcan Then
 
                 If Info.Yn(My.Resources.Pro_EditOrganizaciaN_FirmaNemaVyplneneICOProgramNastaviPravnySubjektNaNezdanitelna) Then
-                    EditObjectOrganizacia.PravnySubjekt = EnumPravnySubjekt.Nezdanitelna
+                    EditObjectOrganizacia.PravnySubjekt = EnumPravnySubjekt.NezdanOsoba_Obcan
                 Else
                     BCheckEditNekontrolovatICO.Checked = True
                 End If
@@ -489,10 +489,10 @@ Partial Public Class EditOrganizaciaN
 
             ' A filled ICO does not fit Nezdanitelna; accepting switches the form to
             ' PravnickaOsoba.
-            If Not String.IsNullOrWhiteSpace(EditObjectOrganizacia.ICO) AndAlso EditObjectOrganizacia.PravnySubjekt = EnumPravnySubjekt.Nezdanitelna Then
+            If Not String.IsNullOrWhiteSpace(EditObjectOrganizacia.ICO) AndAlso EditObjectOrganizacia.PravnySubjekt = EnumPravnySubjekt.NezdanOsoba_Obcan Then
 
                 If Info.Yn(My.Resources.Pro_EditOrganizaciaN_FirmaMaVyplneneICOProgramNastaviPravnySubjektZNezdanitelnej) Then
-                    EditObjectOrganizacia.PravnySubjekt = EnumPravnySubjekt.PravnickaOsoba
+                    EditObjectOrganizacia.PravnySubjekt = EnumPravnySubjekt.Právnický
                 Else
                     BCheckEditNekontrolovatICO.Checked = True
                 End If
@@ -508,7 +508,7 @@ Partial Public Class EditOrganizaciaN
 
         ' "-" stands for no selection; the physical person field is shown only for FyzickaOsoba.
         If Not BLookUpPravnySubjekt.EditValue.Equals("-") AndAlso
-           BLookUpPravnySubjekt.EditValue.Equals(EnumPravnySubjekt.FyzickaOsoba) Then
+           BLookUpPravnySubjekt.EditValue.Equals(EnumPravnySubjekt.Fyzický) Then
 
             If PriamyZapisOsoby Then
 

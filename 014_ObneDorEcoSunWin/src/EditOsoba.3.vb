@@ -225,11 +225,11 @@ Partial Public Class EditOsoba
 
         ' The parameters fill the "?" placeholders in order: first the number type, then the
         ' owner's Oid. Each lookup lists only this person's numbers of one type.
-        BLookUpEditXnoTelefon.Properties.DataSource = New XPCollectionSun(EditUnitOfWork, GetType(tKomunikacneCislo), CriteriaOperator.Parse("[TypCisla.TypID]=? AND Osoba=?", eTypCisla.Telefon, CType(EditObject, tOsoba).Oid))
+        BLookUpEditXnoTelefon.Properties.DataSource = New XPCollectionSun(EditUnitOfWork, GetType(tKomunikacneCislo), CriteriaOperator.Parse("[TypCisla.TypID]=? AND Osoba=?", eTypCisla.Telefón, CType(EditObject, tOsoba).Oid))
         BLookUpEditXnoMobil.Properties.DataSource = New XPCollectionSun(EditUnitOfWork, GetType(tKomunikacneCislo), CriteriaOperator.Parse("[TypCisla.TypID]=? AND Osoba=?", eTypCisla.Mobil, CType(EditObject, tOsoba).Oid))
         BLookUpEditXnoFax.Properties.DataSource = New XPCollectionSun(EditUnitOfWork, GetType(tKomunikacneCislo), CriteriaOperator.Parse("[TypCisla.TypID]=? AND Osoba=?", eTypCisla.Fax, CType(EditObject, tOsoba).Oid))
         ' The mail lookup offers only numbers of type MailPracovny.
-        BLookUpEditXnoMail.Properties.DataSource = New XPCollectionSun(EditUnitOfWork, GetType(tKomunikacneCislo), CriteriaOperator.Parse("[TypCisla.TypID]=? AND Osoba=?", eTypCisla.MailPracovny, CType(EditObject, tOsoba).Oid))
+        BLookUpEditXnoMail.Properties.DataSource = New XPCollectionSun(EditUnitOfWork, GetType(tKomunikacneCislo), CriteriaOperator.Parse("[TypCisla.TypID]=? AND Osoba=?", eTypCisla.Mail, CType(EditObject, tOsoba).Oid))
 
         ' Each child panel edits one collection member of EditObject. The member names must match
         ' the tOsoba properties.

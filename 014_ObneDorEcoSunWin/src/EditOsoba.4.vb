@@ -164,7 +164,7 @@ Partial Public Class EditOsoba
         ' Only a new record gets its type preset. An existing record keeps its stored type.
         If EditForm.EditMod = EditMod.NovyObjekt Then
             DirectCast(EditForm, EditCislo).BLookUpTypCisla.EditValue =
-                EditUnitOfWork.FindObject(GetType(tTypCisla), CriteriaOperator.Parse("TypID=?", eTypCisla.Telefon))
+                EditUnitOfWork.FindObject(GetType(tTypCisla), CriteriaOperator.Parse("TypID=?", eTypCisla.Telefón))
         End If
 
         ' The type is locked for both new and existing records, so a record opened from the phone
@@ -187,7 +187,7 @@ Partial Public Class EditOsoba
 
         If EditForm.EditMod = EditMod.NovyObjekt Then
             DirectCast(EditForm, EditCislo).BLookUpTypCisla.EditValue =
-                EditUnitOfWork.FindObject(GetType(tTypCisla), CriteriaOperator.Parse("TypID=?", eTypCisla.Email))
+                EditUnitOfWork.FindObject(GetType(tTypCisla), CriteriaOperator.Parse("TypID=?", eTypCisla.Mail))
         End If
 
         DirectCast(EditForm, EditCislo).BLookUpTypCisla.Enabled = False

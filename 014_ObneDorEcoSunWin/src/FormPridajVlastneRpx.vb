@@ -134,7 +134,7 @@ Public Class FormPridajVlastneRpx
         ' which file is preselected as XmlFiles(0).
         Dim Cesta As String = AplikaciaWin.AplikaciaData.Cesty.UsersDir(prefixNev, False, uzivatel, "", False)
         RepxFiles = FastDirectoryEnumerator.GetFiles(Cesta, FileIO.SearchOption.SearchTopLevelOnly, koncovkaVyraz)
-        NaplnColectionSuborov(RepxFiles, ObneDor.Fw.Data.eTypDefSub.Uzivatelske)
+        NaplnColectionSuborov(RepxFiles, ObneDor.Fw.Data.eTypDefSub.Vlastne)
 
         Cesta = AplikaciaWin.AplikaciaData.Cesty.UsersDir(prefixNev, True, uzivatel, "", False)
         RepxFiles = FastDirectoryEnumerator.GetFiles(Cesta, FileIO.SearchOption.SearchTopLevelOnly, koncovkaVyraz)
@@ -144,7 +144,7 @@ Public Class FormPridajVlastneRpx
     Private Sub NaplnColectionSuborov(ByVal RepxFiles As ReadOnlyCollection(Of String), leTypDefSub As ObneDor.Fw.Data.eTypDefSub)
 
         Dim uzivatelOid As Guid = Guid.Empty
-        If leTypDefSub = ObneDor.Fw.Data.eTypDefSub.Uzivatelske Then
+        If leTypDefSub = ObneDor.Fw.Data.eTypDefSub.Vlastne Then
             uzivatelOid = lAktuUzivOid
         End If
 
@@ -219,7 +219,7 @@ Public Class FormPridajVlastneRpx
             ltZaznamRepX.UizvatelOid = Guid.Empty
         Else
 
-            ltZaznamRepX.TypRepx = ObneDor.Fw.Data.eTypDefSub.Uzivatelske
+            ltZaznamRepX.TypRepx = ObneDor.Fw.Data.eTypDefSub.Vlastne
             ltZaznamRepX.UizvatelOid = lAktuUzivOid
         End If
 

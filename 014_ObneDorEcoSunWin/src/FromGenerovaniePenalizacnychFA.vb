@@ -101,7 +101,7 @@ Public Class FromGenerovaniePenalizacnychFA
 
         Dim ViewNeskladovychPoloziek As XpViewSun
         ' Only cards whose catalog Charakter is Neskladova are offered.
-        ViewNeskladovychPoloziek = DataSpolFun.GetView(Of tKarta)(_uow, CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.Charakter)} = ?", eCharakterKarty.Neskladova), Nothing)
+        ViewNeskladovychPoloziek = DataSpolFun.GetView(Of tKarta)(_uow, CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.Charakter)} = ?", eCharakterKarty.Neskladová), Nothing)
         SpolFun.BindXpoLookupView(EditParametreFANeskladovaPolozka, String.Join(".", NameOf(tKarta.Katalog), NameOf(tKarta.Katalog.CisloNazov)), ViewNeskladovychPoloziek, NameOf(DataObjectParamPenalFaktury.NeskladovaPolozka),
            New String() {(String.Join(".", NameOf(tKarta.Katalog), NameOf(tKarta.Katalog.CisloNazov))), (String.Join(".", NameOf(tKarta.Sklad), NameOf(tKarta.Sklad.CisloNazov)))},
             _dataObjectParamPenalFaktury, 0, -1, "EditValueObject")

@@ -14,7 +14,7 @@ Public Class GeneratorSEPA_ver001_001_03
         ' Only SEPA_2750001 sets a report. Other types leave InyTypReportu and oreportName
         ' unchanged.
         Select Case oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.SEPA_2750001
+            Case eTypyHomeBank.B7500_01P
                 InyTypReportu = 0
                 oreportName = "PrikUhr_7500"
         End Select
@@ -28,7 +28,7 @@ Public Class GeneratorSEPA_ver001_001_03
         ' left as it was.
         Select Case oPrikazHB.otypHB.XTypHB.IdTypeHB
 
-            Case eTypyHomeBank.SEPA_1750002
+            Case eTypyHomeBank.B7500_02H
                 Return
         End Select
 
@@ -99,7 +99,7 @@ Public Class GeneratorSEPA_ver001_001_03
 
         Select Case oPrikazHB.otypHB.XTypHB.IdTypeHB
 
-            Case eTypyHomeBank.SEPA_1750002
+            Case eTypyHomeBank.B7500_02H
                 Return
         End Select
 

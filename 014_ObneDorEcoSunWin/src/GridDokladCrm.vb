@@ -100,7 +100,7 @@ Public Class GridDokladyCrmExterne
         ' Resetting the title here keeps a second Inicializuj run from appending the case suffix
         ' twice.
         Me.Text = "Fakturačné doklady"
-        Me.DruhDokladuCrm = DruhDokladuCrm.Externe
+        Me.DruhDokladuCrm = DruhDokladuCrm.FA
         Me.UPanelGridDokladyCrm.DruhDokladuCrm = Me.DruhDokladuCrm
         Me.UPanelGridDokladyCrm.DC_Postfix = "FA"
         Me.TypLayout = Me.DruhDokladuCrm
@@ -137,7 +137,7 @@ Public Class GridDokladyCrmObjednavky
     Public Overrides Sub Inicializuj()
         MyBase.Inicializuj()
         Me.Text = "Objednávkové doklady"
-        Me.DruhDokladuCrm = Data.DruhDokladuCrm.Objednavka
+        Me.DruhDokladuCrm = Data.DruhDokladuCrm.obj
         Me.UPanelGridDokladyCrm.DC_Postfix = "OBJ"
         Me.UPanelGridDokladyCrm.DruhDokladuCrm = Me.DruhDokladuCrm
         Me.TypLayout = Me.DruhDokladuCrm

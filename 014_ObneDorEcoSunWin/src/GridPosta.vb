@@ -11,7 +11,7 @@ Public Class GridPosta
     ''' The one-argument constructor never calls the setter, so this default is used without setting
     ''' the title.
     ''' </summary>
-    Dim _ktoreZobrazit As Data.eTypPostyVyber = Data.eTypPostyVyber.AkoAdresat
+    Dim _ktoreZobrazit As Data.eTypPostyVyber = Data.eTypPostyVyber.Celá
 
     Public Property ktoreZobrazit As Data.eTypPostyVyber
         Get

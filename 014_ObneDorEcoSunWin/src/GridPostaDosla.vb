@@ -11,7 +11,7 @@ Public Class GridPostaDosla
     Public Sub New(lAplikaciaWin As AplikaciaWin)
         MyBase.New(lAplikaciaWin)
         ' Limits this screen to incoming post. It is set after the base constructor has run.
-        ktoreZobrazit = eTypPostyVyber.Dosla
+        ktoreZobrazit = eTypPostyVyber.Prijatá
         SetName()
     End Sub
 

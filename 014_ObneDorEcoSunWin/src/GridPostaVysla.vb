@@ -11,7 +11,7 @@ Public Class GridPostaVysla
     Public Sub New(lAplikaciaWin As AplikaciaWin)
         MyBase.New(lAplikaciaWin)
         ' Limits this screen to outgoing post. It is set after the base constructor has run.
-        ktoreZobrazit = eTypPostyVyber.Vysla
+        ktoreZobrazit = eTypPostyVyber.Odoslaná
         SetName()
     End Sub
 

@@ -288,8 +288,8 @@ Public Class GridPrikazNaUhradu
                 If dokladInfoCache.ContainsKey(saldoData.OidZdroj) Then
                     Dim dokladInfo As DokladInfo = dokladInfoCache(saldoData.OidZdroj)
                     ' Preskoc ak je platba v hotovosti a nastavenie je zaskrtnuté (HotovostVpp)
-                    If (dokladInfo.FormaUhrady = eFormaUhrady.PS) OrElse
-                       (dokladInfo.FormaUhrady = eFormaUhrady.PH) Then
+                    If (dokladInfo.FormaUhrady = eFormaUhrady.HOT) OrElse
+                       (dokladInfo.FormaUhrady = eFormaUhrady.HOT) Then
                         ' Cash payment forms PS and PH are dropped only when the HotovostVpp
                         ' setting is on.
                         If CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.HotovostVpp = True Then
@@ -493,7 +493,7 @@ Public Class GridPrikazNaUhradu
         If Not CType(AplikaciaData, AplikaciaDataEcosun).SpolocneAppDataEcoSun.Kaktus Then Exit Sub
         If oidZdroj = Guid.Empty OrElse Not dokladInfo.ContainsKey(oidZdroj) Then Exit Sub
 
-        If dokladInfo(oidZdroj).Schvalenie = eWfsStavZaznamu.Schvalene_DoAsystentaVA Then
+        If dokladInfo(oidZdroj).Schvalenie = eWfsStavZaznamu.Schválené Then
             lprikNaUhr.SchvalenaFD = True
         End If
     End Sub
@@ -570,7 +570,7 @@ Public Class GridPrikazNaUhradu
                 If Not saldoDict.TryGetValue(saldoOid, lSaldo) Then Continue For
 
                 Dim lDoklad = lSaldo.Doklad
-                If Not lDoklad Is Nothing AndAlso (lDoklad.FormaUhrady = eFormaUhrady.PS OrElse lDoklad.FormaUhrady = eFormaUhrady.PH) AndAlso CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.HotovostVpp Then
+                If Not lDoklad Is Nothing AndAlso (lDoklad.FormaUhrady = eFormaUhrady.HOT OrElse lDoklad.FormaUhrady = eFormaUhrady.HOT) AndAlso CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.HotovostVpp Then
                     Continue For
                 End If
 
@@ -614,7 +614,7 @@ Public Class GridPrikazNaUhradu
 
         ' Nastav SchvalenaFD z Doklad.Schvalenie
         Dim lDoklad = lprikNaUhr.Saldo.Doklad
-        If lDoklad.Schvalenie = eWfsStavZaznamu.Schvalene_DoAsystentaVA Then
+        If lDoklad.Schvalenie = eWfsStavZaznamu.Schválené Then
             lprikNaUhr.SchvalenaFD = True
         End If
 
@@ -626,7 +626,7 @@ Public Class GridPrikazNaUhradu
                 lprikNaUhr.SchvalenaOBJV = True
 
                 For Each polozkaOP As tDokladOPF2FS In lDokladPE.Objednavky
-                    If Not (polozkaOP.Objednavka.Schvalenie = eWfsStavZaznamu.Schvalene_DoAsystentaVA) Then
+                    If Not (polozkaOP.Objednavka.Schvalenie = eWfsStavZaznamu.Schválené) Then
                         lprikNaUhr.SchvalenaOBJV = False
                         Exit For
                     End If

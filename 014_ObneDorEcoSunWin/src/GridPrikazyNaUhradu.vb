@@ -57,7 +57,7 @@ Public Class GridPrikazyNaUhradu
         Dim oCriteriaBoth As DevExpress.Data.Filtering.CriteriaOperator = Nothing
         Dim oFinalCriteria As DevExpress.Data.Filtering.CriteriaOperator = Nothing
         If AplikaciaData.AktualnyUzivatel.Pristup("PAM_PRIKAZUHR") = ePristup.PovolenyPlny Then
-            OCriteriaOA = DevExpress.Data.Filtering.CriteriaOperator.Parse("eOdkialZapis = ?", eTypOdkialHbZapis.OAsistent)
+            OCriteriaOA = DevExpress.Data.Filtering.CriteriaOperator.Parse("eOdkialZapis = ?", eTypOdkialHbZapis.Oasis)
         Else
             nemozeFenreVel = True
         End If
@@ -66,7 +66,7 @@ Public Class GridPrikazyNaUhradu
         Else
             nemozePam = True
         End If
-        oCriteriaBoth = DevExpress.Data.Filtering.CriteriaOperator.Parse("eOdkialZapis = ?", eTypOdkialHbZapis.Nezadane)
+        oCriteriaBoth = DevExpress.Data.Filtering.CriteriaOperator.Parse("eOdkialZapis = ?", eTypOdkialHbZapis.Nic)
 
         ' GroupOperator.Combine skips null operands, so orders with eOdkialZapis = Nezadane are
         ' always listed, and each module's orders only when its right set its criterion.

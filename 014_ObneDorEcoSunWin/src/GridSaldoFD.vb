@@ -12,7 +12,7 @@ Public Class GridSaldoFD
         UPanelGridSaldo.ZakazKopia = True
         ' Fixed filter keeps only balances of the FD agenda, so this screen lists payables from
         ' received invoices.
-        UPanelGridSaldo.FixCriteria = CriteriaOperator.Parse("Agenda=?", eSaldoAgenda.FD)
+        UPanelGridSaldo.FixCriteria = CriteriaOperator.Parse("Agenda=?", eSaldoAgenda.FaktúryPrijaté)
     End Sub
 
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)

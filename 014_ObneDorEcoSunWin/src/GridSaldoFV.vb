@@ -12,7 +12,7 @@ Public Class GridSaldoFV
         UPanelGridSaldo.ZakazKopia = True
         ' Fixed filter keeps only balances of the FV agenda, so this screen lists receivables from
         ' issued invoices.
-        UPanelGridSaldo.FixCriteria = CriteriaOperator.Parse("Agenda=?", eSaldoAgenda.FV)
+        UPanelGridSaldo.FixCriteria = CriteriaOperator.Parse("Agenda=?", eSaldoAgenda.FaktúryVystavené)
     End Sub
 
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)

@@ -90,7 +90,7 @@ Public Class GridWfsUkony
                    layPozdrzat.ContentVisible = False
                End If
 
-               If Ukon.Stav = Data.eWfsStav.Pozdrzane Then
+               If Ukon.Stav = Data.eWfsStav.Pozdržané Then
                    btnPozdrzat.Text = My.Resources.Pro_uPanelWfsSchvalovanieTlacidla_ZrusitPozdrzanie
                    btnPozdrzat.ImageOptions.Image = My.Resources.pause
                End If
@@ -98,10 +98,10 @@ Public Class GridWfsUkony
                laySchvalit.ContentVisible = False
                layPozdrzat.ContentVisible = False
                btnZamietnut.Enabled = False
-               If Ukon.Reakcia = Data.eWfsReakcia.Schvalene Then
+               If Ukon.Reakcia = Data.eWfsReakcia.Schválil Then
                    btnZamietnut.Text = My.Resources.Pro_uPanelGridSchvalovanie_Schvalene
                    btnZamietnut.ImageOptions.Image = My.Resources.Action_Grant
-               ElseIf Ukon.Reakcia = Data.eWfsReakcia.Zamietnute Then
+               ElseIf Ukon.Reakcia = Data.eWfsReakcia.Zamietol Then
                    btnZamietnut.Text = My.Resources.Pro_uPanelWfsSchvalovanieTlacidla_Zamietnute
                End If
            End If
@@ -113,13 +113,13 @@ Public Class GridWfsUkony
 
 #Region " Events  "
        Private Sub btnSchvalit_Click(sender As System.Object, e As System.EventArgs) Handles btnSchvalit.Click
-           Me.ValidaciaCommit(Data.eWfsReakcia.Schvalene)
+           Me.ValidaciaCommit(Data.eWfsReakcia.Schválil)
        End Sub
        Private Sub btnZamietnut_Click(sender As System.Object, e As System.EventArgs) Handles btnZamietnut.Click
-           Me.ValidaciaCommit(Data.eWfsReakcia.Zamietnute)
+           Me.ValidaciaCommit(Data.eWfsReakcia.Zamietol)
        End Sub
        Private Sub btnPozdrzat_Click(sender As System.Object, e As System.EventArgs) Handles btnPozdrzat.Click
-           Me.ValidaciaCommit(Data.eWfsReakcia.Pozdrzane)
+           Me.ValidaciaCommit(Data.eWfsReakcia.Pozdržal)
        End Sub
 
 #End Region
@@ -130,12 +130,12 @@ Public Class GridWfsUkony
 
 
            'Ak je už raz stíšené a teraz znovu chcem pozastaviť tak prerobím to
-           If Ukon.Stav = Data.eWfsStav.Pozdrzane And reakcia = Data.eWfsReakcia.Pozdrzane Then
+           If Ukon.Stav = Data.eWfsStav.Pozdržané And reakcia = Data.eWfsReakcia.Pozdržal Then
                ' Pressing hold on an item already on hold lifts the hold: reaction and state both
                ' go back to Nespracovane. This matches the caption that NastavEditPrvky switches
                ' to for held items.
-               Ukon.Reakcia = Data.eWfsReakcia.Nespracovane
-               Ukon.Stav = Data.eWfsStav.Nespracovane
+               Ukon.Reakcia = Data.eWfsReakcia.Nereagoval
+               Ukon.Stav = Data.eWfsStav.Prebieha
            Else
                Ukon.Reakcia = reakcia
            End If

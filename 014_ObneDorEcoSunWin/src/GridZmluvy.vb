@@ -91,7 +91,7 @@ Public Class GridZmluvy
             uPanelFa.RokProperty = "RokVE"
             uPanelFa.Name = "UPanelGridVE"
             uPanelFa.DC_Postfix = "VEFA"
-            uPanelFa.FaSkl = Data.eFaSkl.VyFa
+            uPanelFa.FaSkl = Data.eFaSkl.FA
             page.AddPanel(uPanelFa, LayNew)
             uPanelFa.InitAsChildPanel(uPanelGridZmluvy, "Faktury", Nothing, AplikaciaWin)
 

@@ -251,7 +251,7 @@ Public Class frmKalendarSchodzkyOld
         ' editor is used.
         If upr?.Cmms Then
             Select Case upr.TypUdrzby
-                Case EcoSun.Data.eTypUdrzby.Planovana
+                Case EcoSun.Data.eTypUdrzby.Plánovaná
                     AppForm = New EditPlanovanieUdrzby(lparam)
                 Case EcoSun.Data.eTypUdrzby.Poziadavka
                     AppForm = New EditPoziadavka(lparam)

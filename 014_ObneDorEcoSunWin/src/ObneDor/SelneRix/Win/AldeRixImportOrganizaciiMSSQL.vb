@@ -500,7 +500,7 @@ Namespace Global.ObneDor.EcoSun.Win
 			pOrganizacia.DIC = If(pZdroj.subj_dic, String.Empty).Trim
 
 			' Both Organizacia and Nedefinovane end up as a legal entity.
-			pOrganizacia.PravnySubjekt = If(VratAldeRixTypKlucICO(pZdroj) = eTypOrganizacie.Obcan, EnumPravnySubjekt.FyzickaOsoba, EnumPravnySubjekt.PravnickaOsoba)
+			pOrganizacia.PravnySubjekt = If(VratAldeRixTypKlucICO(pZdroj) = eTypOrganizacie.Obcan, EnumPravnySubjekt.Fyzický, EnumPravnySubjekt.Právnický)
 
 			Call AktualizujOrganizaciu_Adresa(pZdroj, pOrganizacia)
 

@@ -178,9 +178,9 @@ Public Class EditCislo
         ' type, button 0 is hidden, and a click on it does nothing.
         Select Case e.Button.Index
             Case 0
-                If EditObjectCislo.TypCisla.TypID = Data.eTypCisla.Email Then
+                If EditObjectCislo.TypCisla.TypID = Data.eTypCisla.Mail Then
                     OtvorLink(pom)
-                ElseIf EditObjectCislo.TypCisla.TypID = Data.eTypCisla.Tel_Mobil Then
+                ElseIf EditObjectCislo.TypCisla.TypID = Data.eTypCisla.Mobil Then
                     ' SMS uses the record's CisloNormal, not the text typed in the editor.
                     Dim frmSms As New PoslatSms(AplikaciaWin, FindForm, EditObjectCislo.CisloNormal)
                     frmSms.ShowDialog()
@@ -216,7 +216,7 @@ Public Class EditCislo
 
         Dim TypCisla As Data.eTypCisla = CType(TypCisla1.TypID, Data.eTypCisla)
 
-        ZapniVypniTypyMailov(TypCisla = Data.eTypCisla.Email)
+        ZapniVypniTypyMailov(TypCisla = Data.eTypCisla.Mail)
 
 
         ' Both buttons are hidden first. Each type then re-enables only its own, so types not
@@ -224,10 +224,10 @@ Public Class EditCislo
         BButtonEditCislo.Properties.Buttons(0).Visible = False
         BButtonEditCislo.Properties.Buttons(1).Visible = False
 
-        If TypCisla = Data.eTypCisla.Email Then
+        If TypCisla = Data.eTypCisla.Mail Then
             BButtonEditCislo.Properties.Buttons(0).Visible = True
             BButtonEditCislo.Properties.Buttons(0).ToolTip = My.Resources.Pro_EditCislo_PoslatMail
-        ElseIf TypCisla = Data.eTypCisla.Tel_Mobil Then
+        ElseIf TypCisla = Data.eTypCisla.Mobil Then
             BButtonEditCislo.Properties.Buttons(0).Visible = True
             BButtonEditCislo.Properties.Buttons(1).Visible = True
             BButtonEditCislo.Properties.Buttons(0).ToolTip = My.Resources.Pro_EditCislo_PoslatSMS

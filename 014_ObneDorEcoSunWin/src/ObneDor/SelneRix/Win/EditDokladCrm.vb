@@ -38,11 +38,11 @@ Public Class EditDokladCrm
 
         If Me.DesignMode Then Exit Sub
         If TypeOf EditObject Is tDokladyCrmExt Then
-            DruhDokladuCrm = Data.DruhDokladuCrm.FaktAKreditniDoklady
+            DruhDokladuCrm = Data.DruhDokladuCrm.FA
             Me.Text = "Fakturačný doklad"
         ElseIf TypeOf EditObject Is tDokladyCrmObj Then
             Me.Text = "Objednávkový doklad"
-            DruhDokladuCrm = Data.DruhDokladuCrm.ObjednavkoveDoklady
+            DruhDokladuCrm = Data.DruhDokladuCrm.obj
         End If
 
         ' A case passed in EDP wins over ParentObject. It is fetched again through EditUnitOfWork
@@ -64,13 +64,13 @@ Public Class EditDokladCrm
         BindImageComboBoxEditEnum(BImageComboBoxEdit1, GetType(TypDokladuCrm), "Tpoh", False)
         ' Only the date and number fields for this kind are bound. Load hides the unbound ones, so
         ' the two blocks must list the same fields.
-        If DruhDokladuCrm = Data.DruhDokladuCrm.FaktAKreditniDoklady Then
+        If DruhDokladuCrm = Data.DruhDokladuCrm.FA Then
             BImageComboBoxEdit1.OdstranItem(TypDokladuCrm.CDocInvoice, TypDokladuCrm.CDocCreditNote)
             BindXpoTextEdit(BTextEditCisloFa, NameOf(tDokladyCrm.CisloFa))
             BindXpoTextEdit(BDateEditDatVystavenia, NameOf(tDokladyCrm.DatumVyst))
             BindXpoTextEdit(BDateEditDatSpl, NameOf(tDokladyCrm.DatumSplatnosti))
             BindXpoTextEdit(BDateEditDatUhrady, NameOf(tDokladyCrm.DatumUhr))
-        ElseIf DruhDokladuCrm = Data.DruhDokladuCrm.ObjednavkoveDoklady Then
+        ElseIf DruhDokladuCrm = Data.DruhDokladuCrm.obj Then
             BImageComboBoxEdit1.OdstranItem(TypDokladuCrm.CDocOrder, TypDokladuCrm.CDocContract)
             BindXpoTextEdit(BDateEditDatObjed, NameOf(tDokladyCrm.DatumObj))
             BindXpoTextEdit(BDateEditDatDodania, NameOf(tDokladyCrm.DatumDodania))
@@ -110,14 +110,14 @@ Public Class EditDokladCrm
     Private Sub EditHS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If Me.DesignMode Then Exit Sub
 
-        If DruhDokladuCrm = Data.DruhDokladuCrm.FaktAKreditniDoklady Then
+        If DruhDokladuCrm = Data.DruhDokladuCrm.FA Then
             LayoutControlItemCisFA.ContentVisible = True
             LayoutControlItemDatObj.ContentVisible = False
             LayoutControlItemDatVyst.ContentVisible = True
             LayoutControlItemDatDod.ContentVisible = False
             LayoutControlItemDatSplat.ContentVisible = True
             LayoutControlItemDatUhr.ContentVisible = True
-        ElseIf DruhDokladuCrm = Data.DruhDokladuCrm.ObjednavkoveDoklady Then
+        ElseIf DruhDokladuCrm = Data.DruhDokladuCrm.obj Then
             LayoutControlItemDatUhr.ContentVisible = False
             LayoutControlItemDatSplat.ContentVisible = False
             LayoutControlItemDatDod.ContentVisible = True

@@ -14,7 +14,7 @@ Public Class GeneratorHomeBanking_0200
     ''' </summary>
     Public Overrides Sub VyberReport(ByVal ltypHB As tCisHomeBank)
         Select Case oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.pol_0200
+            Case eTypyHomeBank.B0200_01P
                 InyTypReportu = 0
                 oreportName = "PrikUhr_0200"
         End Select

@@ -15,7 +15,7 @@ Public Class GeneratorHomeBanking_1100
     ''' </summary>
     Public Overrides Sub VyberReport(ByVal ltypHB As tCisHomeBank)
         Select Case oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.pol_1100
+            Case eTypyHomeBank.B1100_01P
                 InyTypReportu = 0
                 oreportName = "PrikUhr_1100"
         End Select

@@ -15,7 +15,7 @@ Public Class GeneratorHomeBanking_5200
     ''' </summary>
     Public Overrides Sub VyberReport(ByVal ltypHB As tCisHomeBank)
         Select Case oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.pol_5200
+            Case eTypyHomeBank.B5200_01P
                 InyTypReportu = 0
                 oreportName = "PrikazNaUhradu_5200"
         End Select

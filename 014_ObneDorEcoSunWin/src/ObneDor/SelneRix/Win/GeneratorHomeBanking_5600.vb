@@ -15,7 +15,7 @@ Public Class GeneratorHomeBanking_5600
     ''' </summary>
     Public Overrides Sub VyberReport(ByVal ltypHB As tCisHomeBank)
         Select Case oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.pol_5600
+            Case eTypyHomeBank.B5600_01P
                 InyTypReportu = 0
                 oreportName = "PrikazNaUhradu_5600"
         End Select

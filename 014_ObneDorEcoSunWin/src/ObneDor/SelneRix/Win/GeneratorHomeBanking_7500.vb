@@ -14,7 +14,7 @@ Public Class GeneratorHomeBanking_7500
     ''' </summary>
     Public Overrides Sub VyberReport(ByVal ltypHB As tCisHomeBank)
         Select Case oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.pol_7500
+            Case eTypyHomeBank.B7500_01P
                 InyTypReportu = 0
                 oreportName = "PrikUhr_7500"
         End Select

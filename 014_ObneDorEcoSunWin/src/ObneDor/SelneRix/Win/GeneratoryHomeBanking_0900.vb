@@ -16,7 +16,7 @@ Public Class GeneratoryHomeBanking_0900
     ''' </summary>
     Public Overrides Sub VyberReport(ByVal ltypHB As tCisHomeBank)
         Select Case oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.pol_0900, eTypyHomeBank.pol_1100
+            Case eTypyHomeBank.B0900_01P, eTypyHomeBank.B1100_01P
                 InyTypReportu = 0
                 oreportName = "PrikUhr_0900"
         End Select

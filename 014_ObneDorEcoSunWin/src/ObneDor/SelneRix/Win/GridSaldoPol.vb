@@ -46,12 +46,12 @@ Public Class GridSaldoPol
             ' Without receivables access, issued items are filtered out; without payables access,
             ' received ones are.
             If AplikaciaData.AktualnyUzivatel.Pristup("PristupPohladavky") = Fw.Data.ePristup.Nie Then
-                cr1 = DevExpress.Data.Filtering.CriteriaOperator.Parse("Saldo.Typ<>?", Data.eTypNorritec.Vydane)
+                cr1 = DevExpress.Data.Filtering.CriteriaOperator.Parse("Saldo.Typ<>?", Data.eTypNorritec.Pohľadávky)
             End If
             Dim cr2 As CriteriaOperator
             cr2 = Nothing
             If AplikaciaData.AktualnyUzivatel.Pristup("PristupZavazky") = Fw.Data.ePristup.Nie Then
-                cr2 = DevExpress.Data.Filtering.CriteriaOperator.Parse("Saldo.Typ<>?", Data.eTypNorritec.Prijate)
+                cr2 = DevExpress.Data.Filtering.CriteriaOperator.Parse("Saldo.Typ<>?", Data.eTypNorritec.Záväzky)
             End If
             ' CriteriaOperator.And skips Nothing operands, so a user with both rights gets no
             ' fixed filter, and one lacking both sees neither kind.
