@@ -25,7 +25,7 @@ Partial Class FormRALRAREXFilterReportSpravcuHTML
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FormRALRAREXFilterReportSpravcuHTML))
         Me.BLayoutControlMain = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridVyjazdFilter = New ObneDor.EcoSun.Win.uPanelGridVyjazd()
+        Me.UPanelGridVyjazdFilter = New uPanelGridVyjazd()
         Me.BGridLookUpEditOrganizacia = New ObneDor.Fw.Win.bGridLookUpEdit()
         Me.BGridLookUpEdit1View = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.BDateEditDatumDo = New ObneDor.Fw.Win.bDateEdit()
@@ -369,7 +369,7 @@ Partial Class FormRALRAREXFilterReportSpravcuHTML
     Friend WithEvents BLayoutControlItemOrganizacia As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents EmptySpaceItem6 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents UPanelGridVyjazdFilter As ObneDor.EcoSun.Win.uPanelGridVyjazd
+    Friend WithEvents UPanelGridVyjazdFilter As uPanelGridVyjazd
     Friend WithEvents BLayoutControlItemPanel As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
 

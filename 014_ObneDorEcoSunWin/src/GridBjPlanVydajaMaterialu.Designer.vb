@@ -27,7 +27,7 @@ Partial Class GridBjPlanVydajaMaterialu
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.SimpleSeparator1 = New DevExpress.XtraLayout.SimpleSeparator()
         Me.BLayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
-        Me.UPanelGridPlan = New ObneDor.EcoSun.Win.uPanelGridbjPlanVyroby()
+        Me.UPanelGridPlan = New uPanelGridbjPlanVyroby()
         CType(Me.RepositoryItemLookUpEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.RepositoryItemSpinEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -21,7 +21,7 @@ Partial Class GridCisDefPrehliadkyUTZ
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridCisDefPrehliadkyUTZ))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridCisDefPrehliadkyUTZ = New ObneDor.EcoSun.Win.uPanelGridCisDefPrehliadkyUTZ()
+        Me.UPanelGridCisDefPrehliadkyUTZ = New uPanelGridCisDefPrehliadkyUTZ()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -21,7 +21,7 @@ Partial Class GridDruhNedostatkuUTZV3
     Private Sub InitializeComponent()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
-        Me.UPanelGridDruhNedostatkuUTZ = New ObneDor.EcoSun.Win.uPanelGridDruhNedostatkuUTZ()
+        Me.UPanelGridDruhNedostatkuUTZ = New uPanelGridDruhNedostatkuUTZ()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BLayoutControl1.SuspendLayout()

@@ -24,7 +24,7 @@ Partial Class GridKnihaJazdy
         Me.BXtraTabControl1 = New ObneDor.Fw.Win.bXtraTabControl()
         Me.BXtraTabPageNaklady = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageTankovanie = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.UPanelGridKnihaJazdy1 = New ObneDor.EcoSun.Win.uPanelGridKnihaJazdy()
+        Me.UPanelGridKnihaJazdy1 = New uPanelGridKnihaJazdy()
         Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.BLayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.BLayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()

@@ -23,7 +23,7 @@ Partial Class GridKontacia
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridKontacia))
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.PanelGridKontacie = New ObneDor.EcoSun.Win.uPanelGridKontacie()
+        Me.PanelGridKontacie = New uPanelGridKontacie()
         Me.LayoutControlGroup2 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.RepositoryItemComboBoxVyber, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -26,7 +26,7 @@ Partial Class GridObchodnyPripad
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.UPanelControlsVK1 = New ObneDor.EcoSun.Win.uPanelControlsVK()
         Me.UPanelGridUcastnici = New ObneDor.Fw.Win.uPanelGrid()
-        Me.UPanelGridPraca = New ObneDor.EcoSun.Win.uPanelGridPraca()
+        Me.UPanelGridPraca = New uPanelGridPraca()
         Me.BLayoutControl2 = New ObneDor.Fw.Win.bLayoutControl()
         Me.UPanelListViewMiestoVysielania = New ObneDor.EcoSun.Win.uPanelListViewMiestoVysielania()
         Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()

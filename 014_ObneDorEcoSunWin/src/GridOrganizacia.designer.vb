@@ -22,8 +22,8 @@ Partial Class GridOrganizacia
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridOrganizacia))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl
         Me.UPanelGridESW = New ObneDor.Fw.Win.uPanelGrid
-        Me.UPanelGridPraca = New ObneDor.EcoSun.Win.uPanelGridPraca
-        Me.UPanelGridSkolenie1 = New ObneDor.EcoSun.Win.uPanelGridSkolenie
+        Me.UPanelGridPraca = New uPanelGridPraca
+        Me.UPanelGridSkolenie1 = New uPanelGridSkolenie
         Me.UPanelGridBankoveUcty = New ObneDor.Fw.Win.uPanelGrid
         Me.UPanelGridPosta1 = New ObneDor.EcoSun.Win.uPanelGridPosta
         Me.RtFpanelPoznamka = New ObneDor.Fw.Win.RTFpanel
@@ -1244,11 +1244,11 @@ Partial Class GridOrganizacia
     Friend WithEvents UPanelGridBankoveUcty As ObneDor.Fw.Win.uPanelGrid
     Friend WithEvents GroupBankoveUcty As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents UPanelGridSkolenie1 As ObneDor.EcoSun.Win.uPanelGridSkolenie
+    Friend WithEvents UPanelGridSkolenie1 As uPanelGridSkolenie
     Friend WithEvents LayoutControlGroup12 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem14 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlGroup13 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridPraca As ObneDor.EcoSun.Win.uPanelGridPraca
+    Friend WithEvents UPanelGridPraca As uPanelGridPraca
     Friend WithEvents LayoutControlGroup14 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents UPanelGridESW As ObneDor.Fw.Win.uPanelGrid

@@ -30,7 +30,7 @@ Partial Class GridProjekt
         RtFpanelPoznamka = New ObneDor.Fw.Win.RTFpanel()
         PanelGridPrilohy = New uPanelGridFileEcoSun()
         RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
-        UPanelGridPraca1 = New ObneDor.EcoSun.Win.uPanelGridPraca()
+        UPanelGridPraca1 = New uPanelGridPraca()
         PanelGridUlohy = New ObneDor.EcoSun.Win.uPanelGridUloha()
         PanelGridDennik = New ObneDor.EcoSun.Win.uPanelGridUlohaDennik()
         UPanelGridProjekty = New ObneDor.EcoSun.Win.uPanelGridProjekt()

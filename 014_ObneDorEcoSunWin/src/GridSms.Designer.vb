@@ -22,7 +22,7 @@ Partial Class GridSms
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridSms))
         Me.BLayoutControlMain = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridSms = New ObneDor.EcoSun.Win.uPanelGridSms()
+        Me.UPanelGridSms = New uPanelGridSms()
         Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItemPanel = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControlMain, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -26,7 +26,7 @@ Partial Class GridUloha
         Me.UPanelGridHistoriaPrilohy = New uPanelGridFileEcoSun()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.UPanelListViewUcastnici1 = New ObneDor.EcoSun.Win.uPanelListViewUcastnici()
-        Me.UPanelGridPraca1 = New ObneDor.EcoSun.Win.uPanelGridPraca()
+        Me.UPanelGridPraca1 = New uPanelGridPraca()
         Me.MemoEdit1 = New DevExpress.XtraEditors.MemoEdit()
         Me.UPanelGridUloha = New ObneDor.EcoSun.Win.uPanelGridUloha()
         Me.UPanelGridHistoria = New ObneDor.EcoSun.Win.uPanelGridUloha()
@@ -630,7 +630,7 @@ Partial Class GridUloha
     Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents MemoEdit1 As DevExpress.XtraEditors.MemoEdit
     Friend WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents UPanelGridPraca1 As ObneDor.EcoSun.Win.uPanelGridPraca
+    Friend WithEvents UPanelGridPraca1 As uPanelGridPraca
     Friend WithEvents LayoutControlGroup6 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem10 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents UPanelGridSpravy As uPanelGridSprava

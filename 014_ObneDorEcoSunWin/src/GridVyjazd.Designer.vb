@@ -23,7 +23,7 @@ Partial Class GridVyjazd
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.BXtraTabControl1 = New ObneDor.Fw.Win.bXtraTabControl()
         Me.BXtraTabPagePrilohy = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.UPanelGridVyjazd = New ObneDor.EcoSun.Win.uPanelGridVyjazd()
+        Me.UPanelGridVyjazd = New uPanelGridVyjazd()
         Me.BLayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.BLayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.BLayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()
@@ -165,7 +165,7 @@ Partial Class GridVyjazd
 
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents BLayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridVyjazd As ObneDor.EcoSun.Win.uPanelGridVyjazd
+    Friend WithEvents UPanelGridVyjazd As uPanelGridVyjazd
     Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BXtraTabControl1 As ObneDor.Fw.Win.bXtraTabControl
     Friend WithEvents BXtraTabPagePrilohy As ObneDor.Fw.Win.bXtraTabPage

@@ -23,7 +23,7 @@ Partial Class GridWfsSablonyMailov
         Me.components = New System.ComponentModel.Container()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
-        Me.UPanelGridWfsSablonyMailov1 = New ObneDor.EcoSun.Win.uPanelGridWfsSablonyMailov()
+        Me.UPanelGridWfsSablonyMailov1 = New uPanelGridWfsSablonyMailov()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BLayoutControl1.SuspendLayout()
@@ -124,6 +124,6 @@ Partial Class GridWfsSablonyMailov
 
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridWfsSablonyMailov1 As ObneDor.EcoSun.Win.uPanelGridWfsSablonyMailov
+    Friend WithEvents UPanelGridWfsSablonyMailov1 As uPanelGridWfsSablonyMailov
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
 End Class

@@ -26,7 +26,7 @@ Partial Class GridDanovyUrad
         Me.UPanelGridBankovyUcet = New ObneDor.Fw.Win.uPanelGrid()
         Me.UPanelGridFilePrilohy = New ObneDor.Fw.Win.uPanelGridFile()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
-        Me.UPanelGridZdravPoistovna = New ObneDor.SelneRix.Win.uPanelGridDanovyUrad()
+        Me.UPanelGridZdravPoistovna = New uPanelGridDanovyUrad()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()
