@@ -479,7 +479,7 @@ Partial Class FromGenerovaniePenalizacnychFA
         Me.UPanelGridFaktury.filteringUIContext = Nothing
         Me.UPanelGridFaktury.FormatColumnsDict = Nothing
         Me.UPanelGridFaktury.GridID = Nothing
-        Me.UPanelGridFaktury.GridStatusBar = ObneDor.Fw.Win.uPanelGrid.enumGridStatusBar.Single
+        Me.UPanelGridFaktury.GridStatusBar = ObneDor.Fw.Win.Moznosti.Zobrazit
         Me.UPanelGridFaktury.IsLinqDatasource = False
         Me.UPanelGridFaktury.jePrezeraciMod = False
         Me.UPanelGridFaktury.KontrolovatChybneSumare = False

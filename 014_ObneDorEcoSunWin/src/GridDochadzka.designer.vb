@@ -65,7 +65,7 @@ Partial Class GridDochadzka
         UPanelGridSumar.filteringUIContext = Nothing
         UPanelGridSumar.FormatColumnsDict = Nothing
         UPanelGridSumar.GridID = Nothing
-        UPanelGridSumar.GridStatusBar = ObneDor.Fw.Win.uPanelGrid.StavBaru.Ja
+        UPanelGridSumar.GridStatusBar = ObneDor.Fw.Win.Moznosti.Zobrazit
         UPanelGridSumar.IsLinqDatasource = False
         UPanelGridSumar.jePrezeraciMod = False
         UPanelGridSumar.LinqIFSource = Nothing
@@ -114,7 +114,7 @@ Partial Class GridDochadzka
         UPanelGridKampane.filteringUIContext = Nothing
         UPanelGridKampane.FormatColumnsDict = Nothing
         UPanelGridKampane.GridID = Nothing
-        UPanelGridKampane.GridStatusBar = ObneDor.Fw.Win.uPanelGrid.StavBaru.Ja
+        UPanelGridKampane.GridStatusBar = ObneDor.Fw.Win.Moznosti.Zobrazit
         UPanelGridKampane.IsLinqDatasource = False
         UPanelGridKampane.jePrezeraciMod = False
         UPanelGridKampane.LinqIFSource = Nothing

@@ -161,7 +161,7 @@ Partial Class GridTlakoveUTZ
         Me.UPanelGridZariadenieUTZ.filteringUIContext = Nothing
         Me.UPanelGridZariadenieUTZ.FormatColumnsDict = Nothing
         Me.UPanelGridZariadenieUTZ.GridID = Nothing
-        Me.UPanelGridZariadenieUTZ.GridStatusBar = ObneDor.Fw.Win.uPanelGrid.GridStatusBarEnum.AutoSize
+        Me.UPanelGridZariadenieUTZ.GridStatusBar = ObneDor.Fw.Win.Moznosti.Predvolene
         Me.UPanelGridZariadenieUTZ.IsLinqDatasource = False
         Me.UPanelGridZariadenieUTZ.jePrezeraciMod = False
         Me.UPanelGridZariadenieUTZ.LinqIFSource = Nothing
