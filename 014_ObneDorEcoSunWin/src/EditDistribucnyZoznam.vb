@@ -20,10 +20,10 @@ Partial Public Class EditDistribucnyZoznam
 
 
     Private Sub InitProperties()
-        Me.BindXpoTextEdit(Me.BTextEditPopis, NameOf(ObneDor.EcoSun.Data.DistribucnyZoznam.Popis))
-        Me.BindImageComboBoxEditEnum(Me.BLookUpEditTyp, GetType(ObneDor.EcoSun.Data.eTypDZ), NameOf(ObneDor.EcoSun.Data.DistribucnyZoznam.TypDz), False)
+        Me.BindXpoTextEdit(Me.BTextEditPopis, NameOf(ObneDor.EcoSun.Data.tDistribucnyZoznam.Popis))
+        Me.BindImageComboBoxEditEnum(Me.BLookUpEditTyp, GetType(ObneDor.EcoSun.Data.eTypDZ), NameOf(ObneDor.EcoSun.Data.tDistribucnyZoznam.TypDz), False)
 
-        Me.PanelGridAdresati.InitAsChildEdit(Me.EditObject, NameOf(ObneDor.EcoSun.Data.DistribucnyZoznam.ZoznamMailov), Nothing, Me.AplikaciaWin, True, Nothing, True)
+        Me.PanelGridAdresati.InitAsChildEdit(Me.EditObject, NameOf(ObneDor.EcoSun.Data.tDistribucnyZoznam.ZoznamMailov), Nothing, Me.AplikaciaWin, True, Nothing, True)
     End Sub
 
     Private Sub BLayoutControl1_LayoutUpgrade(sender As Object, e As DevExpress.Utils.LayoutUpgradeEventArgs) Handles BLayoutControl1.LayoutUpgrade

@@ -35,10 +35,10 @@ Public Class EditDochadzkaPrerusenie
 
         ' NameOf supplies only the member name as text; the binding resolves it against the edited
         ' record at run time.
-        BindXpoTextEdit(BCalcEditKodPrichod, NameOf(tPlan.KodPrichod))
-        BindXpoTextEdit(BCalcEditKodOdchod, NameOf(tPlan.KodOdchod))
-        BindXpoTextEdit(BTextEditNazov, NameOf(tPlan.Nazov))
-        BindImageComboBoxEditEnum(BImageComboBoxTyp, GetType(eDochadzkaTyp), NameOf(tPlan.Typ), False)
+        BindXpoTextEdit(BCalcEditKodPrichod, NameOf(tDochadzkaPrerusenie.KodPrichod))
+        BindXpoTextEdit(BCalcEditKodOdchod, NameOf(tDochadzkaPrerusenie.KodOdchod))
+        BindXpoTextEdit(BTextEditNazov, NameOf(tDochadzkaPrerusenie.Nazov))
+        BindImageComboBoxEditEnum(BImageComboBoxTyp, GetType(eDochadzkaTyp), NameOf(tDochadzkaPrerusenie.Typ), False)
 
     End Sub
 

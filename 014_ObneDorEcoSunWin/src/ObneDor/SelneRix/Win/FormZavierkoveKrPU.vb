@@ -63,12 +63,12 @@ Public Class FormZavierkoveKrPU
         uow = New UnitOfWorkSelneRix(AplikaciaData)
         If PokladnaBanka IsNot Nothing Then
             ' The lookups are bound only for a single item, where they show its posting settings.
-            SpolFun.BindXpoLookupView(BLookUpEditDruhZKR, NameOf(tDruhUctDokladu.Druh), DataSpolFun.GetView(Of tDruhUctDokladu)(uow, Nothing, Nothing), _frmEditDetail.BindProperty(NameOf(tPokladnaBankaBase.ZavKurzDruhDokladu)),
+            SpolFun.BindXpoLookupView(BLookUpEditDruhZKR, NameOf(tDruhUctDokladu.Druh), DataSpolFun.GetView(Of tDruhUctDokladu)(uow, Nothing, Nothing), _frmEditDetail.BindProperty(NameOf(IPokladnaBankaZKR.ZavKurzDruhDokladu)),
                               New String() {tDruhUctDokladu.Fields.Druh.PropertyName, tDruhUctDokladu.Fields.Nazov.PropertyName}, PokladnaBanka, 0, -1, "EditValueObject")
-            SpolFun.BindXpoLookupView(BLookUpEditUcetZKrZisk, NameOf(tUctovyRozvrh.Ucet), DataSpolFun.GetView(Of tUcetAnalytika)(uow, DataSpolfunSelneRix.DajCriteriaAnalytUcet(), Nothing), _frmEditDetail.BindProperty(NameOf(tPokladnaBankaBase.ZavKurzUcetZisk)),
-                              New String() {NameOf(tUctovyRozvrh.Ucet), NameOf(tUctovyRozvrh.Nazov)}, PokladnaBanka, 0, -1, "EditValueObject")
-            SpolFun.BindXpoLookupView(BLookUpEditUcetZKrStrata, NameOf(tUctovyRozvrh.Ucet), DataSpolFun.GetView(Of tUcetAnalytika)(uow, DataSpolfunSelneRix.DajCriteriaAnalytUcet(), Nothing),
-                              _frmEditDetail.BindProperty(NameOf(tPokladnaBankaBase.ZavKurzUcetStrata)), New String() {NameOf(tUctovyRozvrh.Ucet), NameOf(tUctovyRozvrh.Nazov)}, PokladnaBanka, 0, -1, "EditValueObject")
+            SpolFun.BindXpoLookupView(BLookUpEditUcetZKrZisk, NameOf(tUcetAnalytika.Ucet), DataSpolFun.GetView(Of tUcetAnalytika)(uow, DataSpolfunSelneRix.DajCriteriaAnalytUcet(), Nothing), _frmEditDetail.BindProperty(NameOf(IPokladnaBankaZKR.ZavKurzUcetZisk)),
+                              New String() {NameOf(tUcetAnalytika.Ucet), NameOf(tUcetAnalytika.Nazov)}, PokladnaBanka, 0, -1, "EditValueObject")
+            SpolFun.BindXpoLookupView(BLookUpEditUcetZKrStrata, NameOf(tUcetAnalytika.Ucet), DataSpolFun.GetView(Of tUcetAnalytika)(uow, DataSpolfunSelneRix.DajCriteriaAnalytUcet(), Nothing),
+                              _frmEditDetail.BindProperty(NameOf(IPokladnaBankaZKR.ZavKurzUcetStrata)), New String() {NameOf(tUcetAnalytika.Ucet), NameOf(tUcetAnalytika.Nazov)}, PokladnaBanka, 0, -1, "EditValueObject")
             'Vyplníme číslo-dokladu
             Dim NoveCisloDokladu As Long = 0L
             If PokladnaBanka.ZavKurzDruhDokladu IsNot Nothing Then
