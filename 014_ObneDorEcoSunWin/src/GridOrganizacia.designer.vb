@@ -22,8 +22,8 @@ Partial Class GridOrganizacia
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridOrganizacia))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl
         Me.UPanelGridESW = New ObneDor.Fw.Win.uPanelGrid
-        Me.UPanelGridPraca = New ObneDor.EcoSun.Win.uPanelGridPraca
-        Me.UPanelGridSkolenie1 = New ObneDor.EcoSun.Win.uPanelGridSkolenie
+        Me.UPanelGridPraca = New uPanelGridPraca
+        Me.UPanelGridSkolenie1 = New uPanelGridSkolenie
         Me.UPanelGridBankoveUcty = New ObneDor.Fw.Win.uPanelGrid
         Me.UPanelGridPosta1 = New ObneDor.EcoSun.Win.uPanelGridPosta
         Me.RtFpanelPoznamka = New ObneDor.Fw.Win.RTFpanel
@@ -32,7 +32,7 @@ Partial Class GridOrganizacia
         Me.uPanelGridProdukty = New ObneDor.EcoSun.Win.uPanelGridZariadenie
         Me.UPanelGridCisla = New ObneDor.EcoSun.Win.uPanelGridCislo
         Me.uPanelGridPrevadzky = New ObneDor.EcoSun.Win.uPanelGridPrevadzka
-        Me.PanelGridPrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun
+        Me.PanelGridPrilohy = New uPanelGridFileEcoSun
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox
         Me.UPanelGridOsoby = New ObneDor.EcoSun.Win.uPanelGridOsoba
         Me.uPanelGridAdresy = New ObneDor.EcoSun.Win.uPanelGridAdresa
@@ -751,7 +751,7 @@ Partial Class GridOrganizacia
         Me.UPanelGridProjekty.SpravcaRozlozeni = Nothing
         Me.UPanelGridProjekty.StlpcePostFix = Nothing
         Me.UPanelGridProjekty.StlpcePostFixPivot = Nothing
-        Me.UPanelGridProjekty.Typ = ObneDor.EcoSun.Data.eTypPripadu.neurceny
+        Me.UPanelGridProjekty.Typ = ObneDor.EcoSun.Data.eTypPripadu.Nič
         Me.UPanelGridProjekty.Uow = Nothing
         Me.UPanelGridProjekty.UseQuickSearch = True
         Me.UPanelGridProjekty.ZakazKopia = False
@@ -795,7 +795,7 @@ Partial Class GridOrganizacia
         Me.uPanelGridUlohy.SpravcaRozlozeni = Nothing
         Me.uPanelGridUlohy.StlpcePostFix = Nothing
         Me.uPanelGridUlohy.StlpcePostFixPivot = Nothing
-        Me.uPanelGridUlohy.Typ = ObneDor.EcoSun.Data.eTypPripadu.neurceny
+        Me.uPanelGridUlohy.Typ = ObneDor.EcoSun.Data.eTypPripadu.Nič
         Me.uPanelGridUlohy.Uow = Nothing
         Me.uPanelGridUlohy.UseQuickSearch = True
         Me.uPanelGridUlohy.ZakazKopia = False
@@ -1210,7 +1210,7 @@ Partial Class GridOrganizacia
     Friend WithEvents LayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents SplitterItemHlavny As ObneDor.Fw.Win.bSplitterItem
-    Friend WithEvents PanelGridPrilohy As ObneDor.EcoSun.Win.uPanelGridFileEcoSun
+    Friend WithEvents PanelGridPrilohy As uPanelGridFileEcoSun
     Friend WithEvents LayoutControlGroup6 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents uPanelGridPrevadzky As ObneDor.EcoSun.Win.uPanelGridPrevadzka
     Friend WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
@@ -1244,11 +1244,11 @@ Partial Class GridOrganizacia
     Friend WithEvents UPanelGridBankoveUcty As ObneDor.Fw.Win.uPanelGrid
     Friend WithEvents GroupBankoveUcty As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents UPanelGridSkolenie1 As ObneDor.EcoSun.Win.uPanelGridSkolenie
+    Friend WithEvents UPanelGridSkolenie1 As uPanelGridSkolenie
     Friend WithEvents LayoutControlGroup12 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem14 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlGroup13 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridPraca As ObneDor.EcoSun.Win.uPanelGridPraca
+    Friend WithEvents UPanelGridPraca As uPanelGridPraca
     Friend WithEvents LayoutControlGroup14 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents UPanelGridESW As ObneDor.Fw.Win.uPanelGrid

@@ -13,7 +13,7 @@ Imports System.ComponentModel.DataAnnotations
 Imports System.Text.RegularExpressions
 Imports System.Data.SqlClient
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 
 	''' <summary>
 	''' Imports subjects and bank accounts from the source SQL Server database into tOrganizacia.
@@ -500,7 +500,7 @@ Namespace Global.ObneDor.SelneRix.Win
 			pOrganizacia.DIC = If(pZdroj.subj_dic, String.Empty).Trim
 
 			' Both Organizacia and Nedefinovane end up as a legal entity.
-			pOrganizacia.PravnySubjekt = If(VratAldeRixTypKlucICO(pZdroj) = eTypOrganizacie.Obcan, EnumPravnySubjekt.FyzickaOsoba, EnumPravnySubjekt.PravnickaOsoba)
+			pOrganizacia.PravnySubjekt = If(VratAldeRixTypKlucICO(pZdroj) = eTypOrganizacie.Obcan, EnumPravnySubjekt.Fyzický, EnumPravnySubjekt.Právnický)
 
 			Call AktualizujOrganizaciu_Adresa(pZdroj, pOrganizacia)
 

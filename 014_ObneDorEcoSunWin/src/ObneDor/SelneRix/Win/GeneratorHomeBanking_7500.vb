@@ -1,7 +1,7 @@
 Imports ObneDor.EcoSun.Win
 Imports ObneDor.SelneRix.Data
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class GeneratorHomeBanking_7500
     Inherits GeneratorHomeBankingBase
 
@@ -14,7 +14,7 @@ Public Class GeneratorHomeBanking_7500
     ''' </summary>
     Public Overrides Sub VyberReport(ByVal ltypHB As tCisHomeBank)
         Select Case oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.pol_7500
+            Case eTypyHomeBank.B7500_01P
                 InyTypReportu = 0
                 oreportName = "PrikUhr_7500"
         End Select

@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Win
 Imports DevExpress.Data.Filtering
 Imports ObneDor.Fw.Win
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 ''' <exclude />
 Public Class GridSaldoPol
     Inherits bXtraFormSelneRix
@@ -24,7 +24,7 @@ Public Class GridSaldoPol
 
     End Sub
 
-    Public Sub New(lAplikaciaWin As AplikaciaWin, pDataSource As ObneDor.Fw.Data.XPCollectionSun(Of ObneDor.SelneRix.Data.tSaldoPol))
+    Public Sub New(lAplikaciaWin As AplikaciaWin, pDataSource As ObneDor.Fw.Data.XPCollectionSun(Of ObneDor.EcoSun.Data.tSaldoPol))
         MyBase.New(lAplikaciaWin)
         ' Toto volanie vyzaduje Windows Form Designer.
         InitializeComponent()
@@ -46,12 +46,12 @@ Public Class GridSaldoPol
             ' Without receivables access, issued items are filtered out; without payables access,
             ' received ones are.
             If AplikaciaData.AktualnyUzivatel.Pristup("PristupPohladavky") = Fw.Data.ePristup.Nie Then
-                cr1 = DevExpress.Data.Filtering.CriteriaOperator.Parse("Saldo.Typ<>?", Data.eTypNorritec.Vydane)
+                cr1 = DevExpress.Data.Filtering.CriteriaOperator.Parse("Saldo.Typ<>?", Data.eTypNorritec.Pohľadávky)
             End If
             Dim cr2 As CriteriaOperator
             cr2 = Nothing
             If AplikaciaData.AktualnyUzivatel.Pristup("PristupZavazky") = Fw.Data.ePristup.Nie Then
-                cr2 = DevExpress.Data.Filtering.CriteriaOperator.Parse("Saldo.Typ<>?", Data.eTypNorritec.Prijate)
+                cr2 = DevExpress.Data.Filtering.CriteriaOperator.Parse("Saldo.Typ<>?", Data.eTypNorritec.Záväzky)
             End If
             ' CriteriaOperator.And skips Nothing operands, so a user with both rights gets no
             ' fixed filter, and one lacking both sees neither kind.
