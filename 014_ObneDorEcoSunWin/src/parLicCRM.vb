@@ -66,7 +66,7 @@ Partial Public Class parLicCRM
         NastavViditelnostModulov(False, NastaveniaLicencie)
 
         ' The Standard edition hides five module items and relabels two checkboxes.
-        If Editobject.AppCrmTyp = eCrmTypLicApp.Standard Then
+        If Editobject.AppCrmTyp = eCrmTypLicApp.Právnická Then
             LayoutControlItemZariad.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             LayoutControlItemObchPrip.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             LayoutControlItemServPrip.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never

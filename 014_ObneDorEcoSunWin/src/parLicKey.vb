@@ -159,7 +159,7 @@ Public Class parLicKey
         End If
 
 
-        Dim TypKluca As eakyTypKlucaVyber = eakyTypKlucaVyber.Ziadny
+        Dim TypKluca As eakyTypKlucaVyber = eakyTypKlucaVyber.Ziaden
         Dim oLic_C As tLicencie = Nothing
         Dim oLic_P As tLicencie = Nothing
         Dim pocCLic As Boolean = False
@@ -181,19 +181,19 @@ Public Class parLicKey
         If Not oLic_P Is Nothing Then pocPlic = True
 
         If pocCLic = True And pocPlic = True Then
-            TypKluca = eakyTypKlucaVyber.Oba_Triedy
+            TypKluca = eakyTypKlucaVyber.Oba
         ElseIf pocCLic = True And pocPlic = False Then
-            TypKluca = eakyTypKlucaVyber.CasClic
+            TypKluca = eakyTypKlucaVyber.Casovy
         ElseIf pocCLic = False And pocPlic = True Then
-            TypKluca = eakyTypKlucaVyber.PlnaLic
+            TypKluca = eakyTypKlucaVyber.Plny
         ElseIf pocCLic = False And pocPlic = False Then
-            TypKluca = eakyTypKlucaVyber.Ziadny
+            TypKluca = eakyTypKlucaVyber.Ziaden
         End If
 
 
-        If Not TypKluca = eakyTypKlucaVyber.Ziadny Then
+        If Not TypKluca = eakyTypKlucaVyber.Ziaden Then
 
-            Dim vyberLic As eakyTypKlucaVyber = eakyTypKlucaVyber.Ziadny
+            Dim vyberLic As eakyTypKlucaVyber = eakyTypKlucaVyber.Ziaden
             Dim vyberOK As Boolean = False
 
             vyberOK = lText_XML.NacitajOdlozenuLicenciu(vyberLic, TypKluca, oLic_P, oLic_C) = Windows.Forms.DialogResult.OK
@@ -202,7 +202,7 @@ Public Class parLicKey
 
                 Dim OdlozenaLic As tLicencie = Nothing
 
-                If vyberLic = eakyTypKlucaVyber.CasClic Then
+                If vyberLic = eakyTypKlucaVyber.Casovy Then
                     If Not oLic_C Is Nothing Then
                         OdlozenaLic = oLic_C
                         ' The copied record carries the saved flag. Resetting DruhZaznamu to 0
@@ -217,7 +217,7 @@ Public Class parLicKey
                     Else
                         Info.Vystraha(My.Resources.NastaveniaparLicencieNNebolNajdenyOdlozenyCasovyKluc)
                     End If
-                ElseIf vyberLic = eakyTypKlucaVyber.PlnaLic Then
+                ElseIf vyberLic = eakyTypKlucaVyber.Plny Then
                     If Not oLic_P Is Nothing Then
                         OdlozenaLic = oLic_P
                         DataLicencie.PrelozZObjektuDo(EditObject, OdlozenaLic, False)

@@ -58,7 +58,7 @@ Partial Public Class parLicPRO
 
         ' Editobject is only assigned inside NastavViditelnostModulov, so this check must stay
         ' after that call. A Standard licence hides five module rows and renames two captions.
-        If Editobject.AppProTyp = eProTypLicApp.Standard Then
+        If Editobject.AppProTyp = eProTypLicApp.Právnická Then
             LayoutControlItemZariad.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             LayoutControlItemObchPrip.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             LayoutControlItemServPrip.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never

@@ -15,7 +15,7 @@ Partial Public Class parLicencieN
             Info.Vystraha(My.Resources.NastaveniaparLicencieNNemateOdlozenyZiadnyKluc)
             Exit Sub
         End If
-        Dim zadOdlozenyTypKluca As eakyTypKlucaVyber = eakyTypKlucaVyber.nezadane
+        Dim zadOdlozenyTypKluca As eakyTypKlucaVyber = eakyTypKlucaVyber.Ziaden
         Dim Casovy As Boolean
         Dim Objasny As Boolean
         Dim lLicenciaCas As tLicencie = Nothing
@@ -39,21 +39,21 @@ Partial Public Class parLicencieN
         If Casovy And Objasny Then
             zadOdlozenyTypKluca = eakyTypKlucaVyber.oba
         ElseIf Casovy And Objasny = False Then
-            zadOdlozenyTypKluca = eakyTypKlucaVyber.saziNaCasovy
+            zadOdlozenyTypKluca = eakyTypKlucaVyber.Casovy
         ElseIf Casovy = False And Objasny Then
-            zadOdlozenyTypKluca = eakyTypKlucaVyber.saziNaPlnyKluc
+            zadOdlozenyTypKluca = eakyTypKlucaVyber.Plny
         ElseIf Casovy = False And Objasny = False Then
-            zadOdlozenyTypKluca = eakyTypKlucaVyber.nezadane
+            zadOdlozenyTypKluca = eakyTypKlucaVyber.Ziaden
         End If
         '************************ koniec zistenia platných odložených kľúčov
-        If zadOdlozenyTypKluca <> eakyTypKlucaVyber.nezadane Then
-            Dim navratOdlozenyTypKluca As eakyTypKlucaVyber = eakyTypKlucaVyber.nezadane
+        If zadOdlozenyTypKluca <> eakyTypKlucaVyber.Ziaden Then
+            Dim navratOdlozenyTypKluca As eakyTypKlucaVyber = eakyTypKlucaVyber.Ziaden
             Dim Res As DialogResult = lText_xml.NacitajOdlozenuLicenciu(navratOdlozenyTypKluca, zadOdlozenyTypKluca, lLicenciaBezCas, lLicenciaCas)
             ' Anything other than OK leaves the active licence unchanged.
             If Res = DialogResult.OK Then
 
                 Dim lLicencia As tLicencie = Nothing
-                If navratOdlozenyTypKluca = eakyTypKlucaVyber.saziNaCasovy Then
+                If navratOdlozenyTypKluca = eakyTypKlucaVyber.Casovy Then
                     If lLicenciaCas Is Nothing = False Then
                         lLicencia = lLicenciaCas
                         ' The copy brings the stored record's DruhZaznamu into Editobject, so it
@@ -69,7 +69,7 @@ Partial Public Class parLicencieN
                     Else
                         Info.Vystraha(My.Resources.NastaveniaparLicencieNNebolNajdenyOdlozenyCasovyKluc)
                     End If
-                ElseIf navratOdlozenyTypKluca = eakyTypKlucaVyber.saziNaPlnyKluc Then
+                ElseIf navratOdlozenyTypKluca = eakyTypKlucaVyber.Plny Then
                     If lLicenciaBezCas Is Nothing = False Then
                         lLicencia = lLicenciaBezCas
                         DataLicencie.PrelozZObjektuDo(Editobject, lLicencia, False)

@@ -23,7 +23,7 @@ Partial Class parNavigEcoSun
     Me.components = New System.ComponentModel.Container()
     Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(parNavigEcoSun))
     Me.BehaviorManager1 = New DevExpress.Utils.Behaviors.BehaviorManager(Me.components)
-    Me.BSchedulerStoragePripadKalendar1 = New ObneDor.EcoSun.Win.bSchedulerStoragePripadKalendar()
+    Me.BSchedulerStoragePripadKalendar1 = New bSchedulerStoragePripadKalendar()
     Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
     Me.BCheckEditSamostatnaIkonaKopia = New ObneDor.Fw.Win.bCheckEdit()
     Me.BCheckEditNerozbalovatOblubene = New ObneDor.Fw.Win.bCheckEdit()

@@ -81,7 +81,7 @@ Public Class parShopTerminalAXA
 
         ' This is only a warning. The test continues in a 64-bit process.
         If Environment.Is64BitProcess Then
-            Info.Vystraha(My.Resources.NastaveniaparShopTerminalAXAEcoSunNETJeSpustenyV64BitovejVerziiKomunikaciaSPlatobnymTerminalomPravdepodobneNebudeFungovat)
+            Info.Vystraha(My.Resources.NastaveniaparShopTerminalAXASelneRixNETJeSpustenyV64BitovejVerziiKomunikaciaSPlatobnymTerminalomPravdepodobneNebudeFungovat)
         End If
 
         Me.BSimpleButtonTest.ImageOptions.Image = My.Resources.AnimovanyWait
@@ -235,7 +235,7 @@ FindForm)
         Info.Vystraha(lText)
 
         Dim lTextPrikaz As String = My.Resources.NastaveniaparShopTerminalAXAOtvortePrikazovyRiadokAkoSpravcaAdministratorASpustitePrikazNizsiePoUspesnomRegistrovaniZobraziMaleVyskak & vbCrLf &
-        My.Resources.NastaveniaparShopTerminalAXAWindirSysWOW64Regsvr32ExeCestaKuPriecinkuKdeJeEcosunExeSelriTiaDll
+        My.Resources.NastaveniaparShopTerminalAXAWindirSysWOW64Regsvr32ExeCestaKuPriecinkuKdeJeSelnerixExeSelriTiaDll
         Info.ZobrazitText(My.Resources.NastaveniaparShopTerminalAXARegistrovanieAXAKnizniceDoWindowsCOM,
                           lTextPrikaz,
                           True,

@@ -51,7 +51,7 @@ Public Class parVfpEcoSun
             ' stays.
             Dim cis_dochdata_DBF As String = $"{fd.SelectedPath}\cis_dochdata.DBF"
             If Not My.Computer.FileSystem.FileExists(cis_dochdata_DBF) Then
-                Info.Zakaz(My.Resources.NastaveniaparVfpEcoSunVybraliSteNespravnyPriecinokPreORDATADBF, MLString.ml_string(2412, "Neexistuje ") + cis_dochdata_DBF)
+                Info.Zakaz(My.Resources.NastaveniaparVfpSelneRixVybraliSteNespravnyPriecinokPreORDATADBF, MLString.ml_string(2412, "Neexistuje ") + cis_dochdata_DBF)
                 Exit Sub
             End If
 
@@ -90,14 +90,14 @@ Public Class parVfpEcoSun
 
     Private Sub BSimpleButton1_Click(sender As System.Object, e As System.EventArgs) Handles BSimpleButton1.Click
         If String.IsNullOrEmpty(NastaveniaGlobal.VfpEcoSunAdresar) Then
-            Info.Vystraha(My.Resources.NastaveniaparVfpEcoSunNieJeZadanaCesta, My.Resources.NastaveniaparVfpEcoSunNaprCObnedorwDataFirma001)
+            Info.Vystraha(My.Resources.NastaveniaparVfpSelneRixNieJeZadanaCesta, My.Resources.NastaveniaparVfpSelneRixNaprCObnedorwDataFirma001)
             BButtonEditAdresarEcoSunVFP.Select()
             Exit Sub
         End If
 
         Dim lSpytatVlastnuFirmu As Boolean = True
         If Not NastaveniaGlobal.VlastnaOrganizacia Is Nothing Then
-            If Not Info.Yn(My.Resources.NastaveniaparVfpEcoSunVlastnaFirmaUzExistujeChceteJuAktualizovatZVFPInstalDbf) Then
+            If Not Info.Yn(My.Resources.NastaveniaparVfpSelneRixVlastnaFirmaUzExistujeChceteJuAktualizovatZVFPInstalDbf) Then
                 lSpytatVlastnuFirmu = False
             End If
         End If
@@ -143,7 +143,7 @@ Public Class parVfpEcoSun
             NastaveniaGlobal.VlastnaOrganizacia.Uow.CommitChanges()
         End If
 
-        Info.Oznam(My.Resources.NastaveniaparVfpEcoSunNacitanieVlastnejOrganizaciePrebehloVPoriadku, param1.Cesta, ImpNetRozne1.NavratText)
+        Info.Oznam(My.Resources.NastaveniaparVfpSelneRixNacitanieVlastnejOrganizaciePrebehloVPoriadku, param1.Cesta, ImpNetRozne1.NavratText)
 
     End Sub
 

@@ -155,7 +155,7 @@ Public Class parVtzPrehliadky
             If Fw.Data.DataSpolFun.MaHodnotu(udaj) Then
                 Select Case CType(udaj, enumUdajePrehliadky)
                     Case enumUdajePrehliadky.Prehliadka
-                        nazov = nazov & My.Resources.ParVtzPrehliadkyPrehliadka
+                        nazov = nazov & My.Resources.Prehliadka
                     Case enumUdajePrehliadky.Druh_VTZ
                         If EditObjectZariadenie IsNot Nothing Then nazov = nazov & EditObjectZariadenie.DruhVtz.ToString
                     Case enumUdajePrehliadky.Druh_prehliadky

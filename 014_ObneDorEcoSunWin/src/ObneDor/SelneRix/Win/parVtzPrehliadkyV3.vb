@@ -87,7 +87,7 @@ Public Class parVtzPrehliadkyV3
         ' reminders. Null columns are listed explicitly so rows with no value still match.
         Dim prehliadky = New ObneDor.Fw.Data.XPCollectionSun(Of tPrehliadka)(uow, DevExpress.Data.Filtering.CriteriaOperator.Parse("Vtz = 1 And (Zadanie IS NULL Or Zadanie <> 'Prázdna prehliadka') And (Dokoncene IS NULL Or Dokoncene <> 1) And (JePripomienka IS NULL Or JePripomienka <> 1)"), New DevExpress.Xpo.SortProperty(-1) {})
         progresbar_pocetSpravovanychVyjazdov = prehliadky.Count
-        uow.AplikaciaData.odkazAplikaciaWin.SplashInit(progresbar_pocetSpravovanychVyjazdov, My.Resources.NastaveniaparUtzPrehliadkyPrebiehaNastaveniePripomienkovaniaNaVsetkyNedokoncenePrehliadky, My.Resources.NastaveniaparUtzPrehliadkyPripomienkovaniePrehliadok, String.Empty)
+        uow.AplikaciaData.odkazAplikaciaWin.SplashInit(progresbar_pocetSpravovanychVyjazdov, Global.ObneDor.EcoSun.Win.My.Resources.NastaveniaparUtzPrehliadkyPrebiehaNastaveniePripomienkovaniaNaVsetkyNedokoncenePrehliadky, Global.ObneDor.EcoSun.Win.My.Resources.NastaveniaparUtzPrehliadkyPripomienkovaniePrehliadok, String.Empty)
 
         For Each prehliadka In prehliadky
 
@@ -100,7 +100,7 @@ Public Class parVtzPrehliadkyV3
             Else
                 nazovZariadenia = String.Empty
             End If
-            uow.AplikaciaData.odkazAplikaciaWin.SplashUpdate(String.Format(My.Resources.NastaveniaparUtzPrehliadkyPrehliadkaKZariadeniu01Z2, nazovZariadenia, progresbar_vyjazd_Aktualny, progresbar_pocetSpravovanychVyjazdov), String.Empty, progresbar_vyjazd_Aktualny)
+            uow.AplikaciaData.odkazAplikaciaWin.SplashUpdate(String.Format(Global.ObneDor.EcoSun.Win.My.Resources.NastaveniaparUtzPrehliadkyPrehliadkaKZariadeniu01Z2, nazovZariadenia, progresbar_vyjazd_Aktualny, progresbar_pocetSpravovanychVyjazdov), String.Empty, progresbar_vyjazd_Aktualny)
 
             prehliadka.JePripomienka = True
             ' Zero or a negative day count marks the reminder but keeps any existing
@@ -128,7 +128,7 @@ Public Class parVtzPrehliadkyV3
         Dim progresbar_vyjazd_Aktualny As Integer = 0
         Dim prehliadky = New ObneDor.Fw.Data.XPCollectionSun(Of tPrehliadka)(uow, DevExpress.Data.Filtering.CriteriaOperator.Parse("Vtz = 1 And Zadanie <> 'Prázdna prehliadka'"), New DevExpress.Xpo.SortProperty(-1) {})
         progresbar_pocetSpravovanychVyjazdov = prehliadky.Count
-        uow.AplikaciaData.odkazAplikaciaWin.SplashInit(progresbar_pocetSpravovanychVyjazdov, My.Resources.NastaveniaparUtzPrehliadkyPrebiehaPrepisanieNazvovVsetkychPrehliadok, My.Resources.NastaveniaparUtzPrehliadkyNazvyPrehliadok, String.Empty)
+        uow.AplikaciaData.odkazAplikaciaWin.SplashInit(progresbar_pocetSpravovanychVyjazdov, Global.ObneDor.EcoSun.Win.My.Resources.NastaveniaparUtzPrehliadkyPrebiehaPrepisanieNazvovVsetkychPrehliadok, Global.ObneDor.EcoSun.Win.My.Resources.NastaveniaparUtzPrehliadkyNazvyPrehliadok, String.Empty)
 
         For Each prehliadka In prehliadky
 
@@ -138,7 +138,7 @@ Public Class parVtzPrehliadkyV3
             Else
                 nazovZariadenia = String.Empty
             End If
-            uow.AplikaciaData.odkazAplikaciaWin.SplashUpdate(String.Format(My.Resources.NastaveniaparUtzPrehliadkyPrehliadkaKZariadeniu01Z2, nazovZariadenia, progresbar_vyjazd_Aktualny, progresbar_pocetSpravovanychVyjazdov), String.Empty, progresbar_vyjazd_Aktualny)
+            uow.AplikaciaData.odkazAplikaciaWin.SplashUpdate(String.Format(Global.ObneDor.EcoSun.Win.My.Resources.NastaveniaparUtzPrehliadkyPrehliadkaKZariadeniu01Z2, nazovZariadenia, progresbar_vyjazd_Aktualny, progresbar_pocetSpravovanychVyjazdov), String.Empty, progresbar_vyjazd_Aktualny)
 
             Dim title As String = Me.GetTitle(uow.AplikaciaData, prehliadka)
 
