@@ -51,7 +51,7 @@ Public Class parGlobalnePrilohy
     BSimpleButtonRemoveAttachment.Enabled = False
 
     'ragPrilohy Especially for change type of attachment - to database/hd
-    If NastaveniaFwGlobal.PrilohyUloziskoTyp = tNastaveniaGlobal.eUloziskoTyp.PrilohyAdresar Then
+    If NastaveniaFwGlobal.PrilohyUloziskoTyp = eUloziskoTyp.Adresar Then
       If Not String.IsNullOrEmpty(NastaveniaFwGlobal.PrilohyUloziskoAdresar) Then
         If My.Computer.FileSystem.DirectoryExists(NastaveniaFwGlobal.PrilohyUloziskoAdresar) = True Then
           BSimpleButtonRemoveAttachment.Enabled = True
