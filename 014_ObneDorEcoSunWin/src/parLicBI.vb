@@ -41,7 +41,7 @@ Public Class parLicBI
         ' Reset first, so the field stays read-only unless the unlimited branch changes it.
         BCalcEditLimit.Properties.ReadOnly = True
         ' Only this limit value is shown as the unlimited text instead of a number.
-        If Me.Editobject.AppBILimit = LicencieBase.koncovyHW_PocetBiUserov Then
+        If Me.Editobject.AppBILimit = -1 Then ' -1 is the unlimited limit parLicencie.4 NastavLimit stores (Individuálna)
             BCalcEditLimit.Properties.ReadOnly = False
             BCalcEditLimit.Text = My.Resources.BiNeobmedzenyPocet
         Else
