@@ -42,7 +42,7 @@ Partial Public Class EditPosta
         Me.BLookUpStav = New ObneDor.Fw.Win.bLookUpEditXpc()
         Me.BDateEditDatum = New ObneDor.Fw.Win.bDateEdit()
         Me.BTextEditEvidencneCislo = New ObneDor.Fw.Win.bTextEdit()
-        Me.UPanelGridPrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+        Me.UPanelGridPrilohy = New uPanelGridFileEcoSun()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BLookUpOrganizacia = New ObneDor.Fw.Win.bGridLookUpEditXno()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()

@@ -31,9 +31,9 @@ Partial Public Class EditProjekt
                 Me.GroupProjekt.CaptionImage = My.Resources.BO_Lead
                 Me.GroupProjekt.Text = My.Resources.Obchodný_prípad
                 If AplikaciaData.SpolocneAppData.Brarotor Then
-                    Me.GroupProjekt.Text = AplikaciaData.DajTextBrarotor(My.Resources.Obchodný_prípad, My.Resources.Kampaň)
+                    Me.GroupProjekt.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextBrarotor(My.Resources.Obchodný_prípad, My.Resources.Kampaň)
                 ElseIf AplikaciaData.SpolocneAppData.Garmedex Then
-                    Me.GroupProjekt.Text = AplikaciaData.DajTextGarmedex(My.Resources.Obchodný_prípad, My.Resources.Cenová_ponuka0)
+                    Me.GroupProjekt.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextGarmedex(My.Resources.Obchodný_prípad, My.Resources.Cenová_ponuka0)
                 End If
 
                 LayoutControlGroup7.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
@@ -42,15 +42,15 @@ Partial Public Class EditProjekt
                 Me.Icon = My.Resources.BO_servis1
                 Me.GroupProjekt.CaptionImage = My.Resources.BO_servis
                 Me.GroupProjekt.Text = My.Resources.Servisný_prípad
-                If AplikaciaData.SpolocneAppData.Garmedex Then Me.GroupProjekt.Text = AplikaciaData.DajTextGarmedex(My.Resources.Servisný_prípad, My.Resources.Rokovanie)
+                If AplikaciaData.SpolocneAppData.Garmedex Then Me.GroupProjekt.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextGarmedex(My.Resources.Servisný_prípad, My.Resources.Rokovanie)
                 LayoutControlGroup7.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
             Case eTypPripadu.Projekt
                 Me.Icon = My.Resources.Project_Centre2
                 Me.GroupProjekt.CaptionImage = My.Resources.Project_Centre1
                 ' zbytočne sa prepíšu, ale možno bude dohodnutá situácia kedy niekde iné bude napr. Kampaň (Brarotor)
-                Me.GroupProjekt.Text = AplikaciaData.DajTextPravnik(My.Resources.Projekt, My.Resources.Spis)
-                Me.GroupProjekt.Text = AplikaciaData.DajTextHotel(My.Resources.Projekt, My.Resources.Akcia)
+                Me.GroupProjekt.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextPravnik(My.Resources.Projekt, My.Resources.Spis)
+                Me.GroupProjekt.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextHotel(My.Resources.Projekt, My.Resources.Akcia)
                 LayoutControlGroup7.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
             Case eTypPripadu.Schvaľovanie
@@ -63,7 +63,7 @@ Partial Public Class EditProjekt
                 Me.Icon = My.Resources.zakazka1
                 Me.GroupProjekt.CaptionImage = My.Resources.zakazka
                 Me.GroupProjekt.Text = My.Resources.Zákazka
-                If AplikaciaData.SpolocneAppData.Garmedex Then Me.GroupProjekt.Text = AplikaciaData.DajTextGarmedex(My.Resources.Zákazka, My.Resources.Služobná_cesta0)
+                If AplikaciaData.SpolocneAppData.Garmedex Then Me.GroupProjekt.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextGarmedex(My.Resources.Zákazka, My.Resources.Služobná_cesta0)
                 LayoutControlGroup7.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
             ' Unlike the other types, group 7's visibility is left as it was.
@@ -388,7 +388,7 @@ Partial Public Class EditProjekt
 
         End If
 
-        LayoutControlItemOrganizacia.Text = AplikaciaData.DajTextNortevik(My.Resources.Organizácia, aLabelOrg)
+        LayoutControlItemOrganizacia.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextNortevik(My.Resources.Organizácia, aLabelOrg)
 
 
     End Sub

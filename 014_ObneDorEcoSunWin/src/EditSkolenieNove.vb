@@ -87,7 +87,7 @@ Public Class EditSkolenieNove
     ''' Each tab's panel is created and bound to EditObject in this handler, when that page is
     ''' initialised.
     ''' </summary>
-    Private Sub BXtraTabControlZalozky_PageInit(page As Win.bXtraTabPage) Handles BXtraTabControlZalozky.PageInit
+    Private Sub BXtraTabControlZalozky_PageInit(page As ObneDor.Fw.Win.bXtraTabPage) Handles BXtraTabControlZalozky.PageInit
         If page Is BXtraTabPageUcastnici Then
             page.AddPanel(UPanelUcastnici, LayNew)
             UPanelUcastnici.InitAsChildEdit(EditObject, "Ucastnici", Nothing, AplikaciaWin, False, Nothing, True)

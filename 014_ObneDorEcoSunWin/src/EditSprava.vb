@@ -138,7 +138,7 @@ Public Class EditSprava
         End If
 
         If AplikaciaData.SpolocneAppData.Pravnik Or AplikaciaData.SpolocneAppData.Bukna Then
-            LayoutControlItem8.Text = AplikaciaData.DajTextPravnik(LayoutControlItem8.Text, EcoSun.Data.Konstanty.STR_Spis)
+            LayoutControlItem8.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem8.Text, EcoSun.Data.Konstanty.STR_Spis)
         End If
     End Sub
 
@@ -338,14 +338,14 @@ Public Class EditSprava
 
     Private Sub BLinkLabelUloha_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles BLinkLabelUloha.LinkClicked
         ' The task always opens read-only.
-        AplikaciaWin.MainForm.SpustEditOknoEditObj(EditObject.Uloha, CType(AplikaciaWin, AplikaciaWinEcoSun).DajEditUlohaTyp, AplikaciaWin, oPomocnyObjekt, EditMod.citanie, Nothing)
+        AplikaciaWin.MainForm.SpustEditOknoEditObj(EditObjectSprava.Uloha, CType(AplikaciaWin, AplikaciaWinEcoSun).DajEditUlohaTyp, AplikaciaWin, oPomocnyObjekt, EditMod.citanie, Nothing)
 
     End Sub
 
     Private Sub BLinkLabelPripad_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles BLinkLabelPripad.LinkClicked
         ' EditProjekt is the default. The new-look setting picks the form by case type.
         Dim EditPripadType As Type = GetType(EditProjekt)
-        Dim lPripad As tPripad = EditObject.Pripad
+        Dim lPripad As tPripad = EditObjectSprava.Pripad
 
         If CType(Me.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.NovyVzhladPripadyFormulare Then
             EditPripadType = SpolFunES.DajPripadEditFormType(lPripad.Typ)

@@ -99,7 +99,7 @@ Public Class EditSuvisiacaOrganizacia3
         End If
 
         If AplikaciaData.SpolocneAppData.Pravnik Or AplikaciaData.SpolocneAppData.Bukna Then
-            LayoutControlItem5.Text = AplikaciaData.DajTextPravnik(LayoutControlItem5.Text, MLString.ml_string(1071, My.Resources.Resources.Spis))
+            LayoutControlItem5.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem5.Text, MLString.ml_string(1071, My.Resources.Resources.Spis))
         End If
 
     End Sub
@@ -116,7 +116,7 @@ Public Class EditSuvisiacaOrganizacia3
     Private Sub EditSuvisiacaOrganizacia3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If Not Systemove.IsDesignMode Then
             If AplikaciaData.SpolocneAppData.Pravnik Or AplikaciaData.SpolocneAppData.Bukna Then
-                LayoutControlItem1.Text = AplikaciaData.DajTextPravnik(LayoutControlItem1.Text, EcoSun.Data.Konstanty.STR_Klient)
+                LayoutControlItem1.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem1.Text, EcoSun.Data.Konstanty.STR_Klient)
                 LayoutControlItem4.Visibility = Utils.LayoutVisibility.Always
             End If
         End If

@@ -39,9 +39,9 @@ Public Class EditSuvisiaceZariadenie
     Public Sub LoadInitControls()
         ' Texts are rewritten only in media mode; otherwise the designer resource texts stay.
         If AplikaciaData.SpolocneAppData.Brarotor Then
-            Me.Text = AplikaciaData.DajTextBrarotor(Me.Text, My.Resources.MdiNavMedialneVysielanie)
-            LayoutControlItemPripad.Text = AplikaciaData.DajTextBrarotor(LayoutControlItemPripad.Text, My.Resources.Kampaň)
-            LayoutControlItemZariadenie.Text = AplikaciaData.DajTextBrarotor(LayoutControlItemZariadenie.Text, "Obrazovka")
+            Me.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextBrarotor(Me.Text, My.Resources.MdiNavMedialneVysielanie)
+            LayoutControlItemPripad.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextBrarotor(LayoutControlItemPripad.Text, My.Resources.Kampaň)
+            LayoutControlItemZariadenie.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextBrarotor(LayoutControlItemZariadenie.Text, "Obrazovka")
         End If
     End Sub
     Private Sub EditSuvisiaceZariadenie_Load(sender As Object, e As EventArgs) Handles MyBase.Load

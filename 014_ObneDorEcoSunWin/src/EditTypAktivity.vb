@@ -61,7 +61,7 @@ Public Class EditTypAktivity
             ' SpolocneAppData.Tortatix is set. The equipment group below is always copied.
             If EditMod = Fw.Win.EditMod.Nový Then
                 If TypeOf ParentFormObject Is ObneDor.EcoSun.Data.tDefinicaPlanuUdrzby Then
-                    If SpolocneAppData.Tortatix Then
+                    If AplikaciaData.SpolocneAppData.Tortatix Then
                         PriradZariadenie()
                     End If
                 End If

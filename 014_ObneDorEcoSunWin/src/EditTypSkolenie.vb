@@ -29,7 +29,7 @@ Public Class EditTypSkolenie
     End Sub
 
     Private Sub InitProperties()
-        BindXpoTextEdit(BTextEditNazov, NameOf(SkTypSkolenia.Nazov))
+        BindXpoTextEdit(BTextEditNazov, NameOf(tTypSkolenie.Nazov))
 
         ' The grid edits the DruhySkolenia collection of EditObject.
         UPanelGridChild1.InitAsChildEdit(EditObject, "DruhySkolenia", Nothing, AplikaciaWin, True, Nothing, True)

@@ -79,12 +79,12 @@ Public Class EditUcastniciZoznam
                                                        CType(ParentObject, tUloha).Organizacia.Oid,
                                                        CType(ParentObject, tUloha).Prevadzka.Oid)
             End If
-            MainCollection.FixCriteria = CriteriaOsoby
+            MainCollection.FixedFilterCriteria = CriteriaOsoby
             UPanelGridZoznam.InitAsParent(MainCollection, GetType(EditOsoba), AplikaciaWin, False, False)
             LayoutControlItem1.Text = My.Resources.Osoby
         Else
             MainCollection = New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tUzivatel))
-            MainCollection.FixCriteria = CriteriaOperator.Parse("Neplatny=?", False)
+            MainCollection.FixedFilterCriteria = CriteriaOperator.Parse("Neplatny=?", False)
             UPanelGridZoznam.InitAsParent(MainCollection, GetType(EditOsoba), AplikaciaWin, False, False)
             LayoutControlItem1.Text = My.Resources.Pro_EditUcastniciZoznam_Uzivatelia
         End If

@@ -78,7 +78,7 @@ Public Class EditUcastnik
     Private Sub BLookUpEditTypUcastnika_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BLookUpEditTypUcastnika.EditValueChanged
         If EditObject IsNot Nothing Then
             Dim typUcastnika As eTypUcastnika = DirectCast(CType(sender, bLookUpEdit).EditValue, eTypUcastnika)
-            If typUcastnika = eTypUcastnika.OsobaNeuzivatel Then
+            If typUcastnika = eTypUcastnika.Osoba Then
                 ' Clearing first is needed because WinForms rejects a second binding to the same
                 ' property.
                 BGridLookUpEditXnoOsoba.DataBindings.Clear()

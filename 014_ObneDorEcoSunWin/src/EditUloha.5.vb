@@ -274,10 +274,10 @@ Partial Public Class EditUloha
 		NastavViditelnostGrup(EditUloha.Pripad IsNot Nothing)
 
 		If AplikaciaData.SpolocneAppData.Pravnik Or AplikaciaData.SpolocneAppData.Bukna Then
-			GroupPripad.Text = AplikaciaData.DajTextPravnik(GroupPripad.Text, EcoSun.Data.Konstanty.STR_Spis)
-			LayoutControlPripadObrazok.Text = AplikaciaData.DajTextPravnik(LayoutControlPripadObrazok.Text, EcoSun.Data.Konstanty.STR_Spis)
-			LayoutControlItem53.Text = AplikaciaData.DajTextPravnik(LayoutControlItem53.Text, EcoSun.Data.Konstanty.STR_Klient)
-			LayoutControlItem24.Text = AplikaciaData.DajTextPravnik(LayoutControlItem24.Text, EcoSun.Data.Konstanty.STR_Klient)
+			GroupPripad.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextPravnik(GroupPripad.Text, EcoSun.Data.Konstanty.STR_Spis)
+			LayoutControlPripadObrazok.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextPravnik(LayoutControlPripadObrazok.Text, EcoSun.Data.Konstanty.STR_Spis)
+			LayoutControlItem53.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem53.Text, EcoSun.Data.Konstanty.STR_Klient)
+			LayoutControlItem24.Text = CType(AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem24.Text, EcoSun.Data.Konstanty.STR_Klient)
 		End If
 
 		'Ak sa to robi z kalendara a nova ulohu, tak celý den checkbox nastaví na public

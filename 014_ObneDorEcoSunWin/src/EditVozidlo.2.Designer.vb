@@ -392,7 +392,7 @@ Partial Class EditVozidlo
         Me.UPanelGridVyuzitie.filteringUIContext = Nothing
         Me.UPanelGridVyuzitie.FormatColumnsDict = Nothing
         Me.UPanelGridVyuzitie.GridID = Nothing
-        Me.UPanelGridVyuzitie.GridStatusBar = ObneDor.Fw.Win.GridStatusBarUserConrol.none
+        Me.UPanelGridVyuzitie.GridStatusBar = ObneDor.Fw.Win.Moznosti.Skryt
         Me.UPanelGridVyuzitie.IsLinqDatasource = False
         Me.UPanelGridVyuzitie.jePrezeraciMod = False
         Me.UPanelGridVyuzitie.KontrolovatChybneSumare = False

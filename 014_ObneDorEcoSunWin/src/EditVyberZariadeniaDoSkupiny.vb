@@ -60,7 +60,7 @@ Public Class EditVyberZariadeniaDoSkupiny
             BCheckedComboBoxEditZariadenia.Properties.Items.Clear()
             Dim ctk As EnumDruhVTZ = CType(ParentObject, tSkupinaZariadeni).DruhVtz
             ' A group with no DruhVtz value gets no devices listed.
-            If ctk.MaHodnotu Then
+            If ctk <> 0 Then
                 Dim ctl As tOrganizacia = CType(ParentObject, tSkupinaZariadeni).Organizacia
                 Dim ctm As tPrevadzka = CType(ParentObject, tSkupinaZariadeni).Prevadzka
                 ' With neither organization nor site set, every device of that kind is listed.

@@ -74,7 +74,7 @@ Public Class EditWfsUkony
         ' With more than one action in the step, the approver cannot choose Pozdrz. A
         ' single-action step keeps it.
         If WfsUkon.WfsKrok.Ukony.Count > 1 Then
-            BImageComboBoxReakcia.OdstranItem(Data.eWfsReakcia.Pozdrz)
+            BImageComboBoxReakcia.OdstranItem(Data.eWfsReakcia.Pozdržal)
         End If
     End Sub
     Private Sub EditHS_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -135,7 +135,7 @@ Partial Public Class EditZamestnanec
         'nastavenie Lookupu BLookUpEditXnoMiestoPodnikania
         CType(Me.BLookUpEditXnoMiestoPodnikania.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).DataSource = CType(Me.EditObject, tOsoba).Adresy
         'nastavenie Lookupu BLookUpEditXnoTelefon
-        CType(Me.BLookUpEditXnoTelefon.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).DataSource = New XPCollectionSun(Me.EditUnitOfWork, GetType(tKomunikacneCislo), CriteriaOperator.Parse("[TypCisla.TypID]=? AND Osoba=?", eTypCisla.Telefon, CType(Me.EditObject, tOsoba).Oid))
+        CType(Me.BLookUpEditXnoTelefon.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).DataSource = New XPCollectionSun(Me.EditUnitOfWork, GetType(tKomunikacneCislo), CriteriaOperator.Parse("[TypCisla.TypID]=? AND Osoba=?", eTypCisla.Telefón, CType(Me.EditObject, tOsoba).Oid))
         'nastavenie Lookupu BLookUpEditXnoMobil
         CType(Me.BLookUpEditXnoMobil.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).DataSource = New XPCollectionSun(Me.EditUnitOfWork, GetType(tKomunikacneCislo), CriteriaOperator.Parse("[TypCisla.TypID]=? AND Osoba=?", eTypCisla.Mobil, CType(Me.EditObject, tOsoba).Oid))
         'nastavenie Lookupu BLookUpEditXnoFax
@@ -235,7 +235,7 @@ Partial Public Class EditZamestnanec
     ''' came from.
     ''' </summary>
     Private Sub BLookUpEditXnoTelefon_BeforeEditFormShowDialog(ByRef EditForm As _frmEditDetail) Handles BLookUpEditXnoTelefon.BeforeEditFormShowDialog
-        If EditForm.EditMod = EditMod.Novy Then CType(EditForm, EditCislo).BLookUpTypCisla.EditValue = Me.EditUnitOfWork.FindObject(GetType(tTypCisla), CriteriaOperator.Parse("TypID=?", eTypCisla.Telefon))
+        If EditForm.EditMod = EditMod.Novy Then CType(EditForm, EditCislo).BLookUpTypCisla.EditValue = Me.EditUnitOfWork.FindObject(GetType(tTypCisla), CriteriaOperator.Parse("TypID=?", eTypCisla.Telefón))
         CType(EditForm, EditCislo).BLookUpTypCisla.Enabled = False
     End Sub
     ''' <summary>

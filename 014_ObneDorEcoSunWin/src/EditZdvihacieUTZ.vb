@@ -74,14 +74,14 @@ Public Class EditZdvihacieUTZ
         BindXpoTextEdit(Me.BTextEditVyrobneCislo, tZariadenie.Fields.SerioveCislo.PropertyName)
         ' The group list is limited to groups of the same DruhUtz as this form's device.
         BindXpoLookup(Me.BLookUpEditXnoSkupina, "SkupinaKod", New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaUtz), CriteriaOperator.Parse("DruhUtz = ?", EnumDruhUTZ.Zdvíhacie)), "SkupinaUtz!", tSkupinaUtz.Fields.SkupinaKod.PropertyName, tSkupinaUtz.Fields.SkupinaNazov.PropertyName)
-        BindXpoDateEdit(Me.BDateEditDatumZaradenia, tZariadenieBase.Fields.DatumZaradenia.PropertyName)
+        BindXpoDateEdit(Me.BDateEditDatumZaradenia, tZariadenie.Fields.DatumZaradenia.PropertyName)
         'Organizacia
         BindXpoGridLookup(Me.BGridLookUpEditXnoOrganizacia, tOrganizaciaBase.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOrganizacia)), "Organizacia!", New String() {tOrganizaciaBase.Fields.Nazov.PropertyName, tOrganizacia.Fields.PostovaAdresa.CelaAdresa.PropertyName}, 0)
         'Prevadzky
         BindXpoGridLookup(Me.BGridLookUpEditXnoPrevadzka, tOrganizaciaBase.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tPrevadzka)), "Prevadzka!", New String() {tOrganizaciaBase.Fields.Nazov.PropertyName}, 0)
         'Umiestnenie
         BindXpoLookup(Me.BLookUpEditXnoUmiestnenie, "Popis", New XPCollectionSun(EditUnitOfWork, GetType(tUmiestnenie)), "UmiestnenieObjekt!", tUmiestnenie.Fields.Popis.PropertyName)
-        BindXpoTextEdit(Me.BTextEditRokVyroby, tZariadenieBase.Fields.RokVyroby.PropertyName)
+        BindXpoTextEdit(Me.BTextEditRokVyroby, tZariadenie.Fields.RokVyroby.PropertyName)
         BindXpoTextEdit(Me.BTextEditVyrobca, tUtzZariadenieZdvihacie.Fields.Vyrobca.PropertyName)
         BindXpoTextEdit(Me.BTextEditTypoveOznacenie, tUtzZariadenieZdvihacie.Fields.TypoveOznacenie.PropertyName)
         BindXpoTextEdit(Me.BTextEditPopisZariadenia, tUtzZariadenieZdvihacie.Fields.Popis.PropertyName)

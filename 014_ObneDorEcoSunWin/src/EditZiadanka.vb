@@ -145,7 +145,7 @@ Public Class EditZiadanka
                 Else
                     ' Approved or in-progress requests switch to mOpravaZaznamu and skip the hours
                     ' and date setup below.
-                    If Me.EditObjectZiadanka.StavSchvalenia = eWfsStavZaznamu.Schvaleny OrElse Me.EditObjectZiadanka.StavSchvalenia = eWfsStavZaznamu.VApracovani Then
+                    If Me.EditObjectZiadanka.StavSchvalenia = eWfsStavZaznamu.Schválené OrElse Me.EditObjectZiadanka.StavSchvalenia = eWfsStavZaznamu.Prebieha Then
                         Me.EditMod = ObneDor.Fw.Win.EditMod.mOpravaZaznamu
                     Else
                         ' A stored hour count means a single-day request, so the end date is

@@ -6,4 +6,6 @@ Public Class bXtraTabbedMdiManager
     Inherits DevExpress.XtraTabbedMdi.XtraTabbedMdiManager
 
     Public Property ClosePageButtonShowMode As DevExpress.XtraTab.ClosePageButtonShowMode
+    ''' <summary>True when everything in the tabs is loaded (as bTabbedView.UzNacitane); the designers set it False.</summary>
+    Public Property UzNacitane As Boolean
 End Class

@@ -27,7 +27,6 @@ namespace DevExpress.XtraEditors.Controls
     public enum CameraMenuItemVisibility { Auto, Always, Never }
     public enum PaintStyles { Default, Light }
     public enum CloseUpReason { }
-    public enum HotTrackSelectMode { SelectItemOnHotTrack, SelectItemOnHotTrackEx, SelectItemOnClick }
     public enum ButtonStates { None, Hottrack, Pressed, Disabled }
 
     public partial class EditorButtonImageOptions : Utils.ImageCollectionImageOptions

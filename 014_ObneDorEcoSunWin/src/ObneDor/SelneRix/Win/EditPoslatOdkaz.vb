@@ -67,7 +67,7 @@ Public Class EditPoslatOdkaz : Inherits bXtraForm
 
             Info.Cakaj(True, MLString.ml_string(2221, "Moment, odosielam odkaz..."))
 
-            ObneDor.SelneRix.Data.MailySelneRix.Posli(BTextEditEmail.EditValue.ToString, String.Empty, String.Empty, _
+            ObneDor.EcoSun.Data.MailyEcoSun.Posli(BTextEditEmail.EditValue.ToString, String.Empty, String.Empty, _
                                                   MLString.ml_string(2222, "Odkaz na ObneDor.SelneRix aplikačný objekt"), Nothing, Nothing, Nothing, {lfInfo})
 
             Info.Cakaj(False, "Pracujem")
