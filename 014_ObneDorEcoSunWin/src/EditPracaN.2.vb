@@ -244,7 +244,7 @@ Partial Public Class EditPracaN
             Case BXtraTabPagePrilohy.Name
                 Dim panelPrilohy As New uPanelGridFileEcoSun()
                 page.AddPanel(panelPrilohy, LayNew)
-                panelPrilohy.InitAsChildEdit(EditObject, NameOf(tCrmBase.Prilohy), Nothing, AplikaciaWin, True, Nothing, True)
+                panelPrilohy.InitAsChildEdit(EditObject, NameOf(tPraca.Prilohy), Nothing, AplikaciaWin, True, Nothing, True)
         End Select
     End Sub
 

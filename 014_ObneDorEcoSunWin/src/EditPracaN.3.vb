@@ -304,7 +304,7 @@ Partial Public Class EditPracaN
             With CType(BLookUpEditXnoVykonal.Properties.DataSource, XPView)
                 .Criteria = CriteriaOperator.And(
                     .Criteria,
-                    CriteriaOperator.Parse($"LoginUzivatel.Oid IN({DataSpolFun.DajGuidyPreCriteriaInZoZoznamu(AplikaciaDataEcosun.Nastavenia.Global.CmmsZodpovedni)})")
+                    CriteriaOperator.Parse($"LoginUzivatel.Oid IN({DataSpolFun.DajGuidyPreCriteriaInZoZoznamu(CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.CmmsZodpovedni)})")
                     )
                 .Reload()
             End With

@@ -30,7 +30,7 @@ Public Class EditSkladovaPozicia
         Me.BLookUpEditSklad.Properties.ValueMember = NameOf(Data.tSklad.Cislo)
         ' OnPropertyChanged writes the choice to the record as soon as it changes, not when the
         ' editor loses focus.
-        Me.BLookUpEditSklad.DataBindings.Add("EditValue", Me.EditCollection, NameOf(Data.tSkladPozicia.Sklad), True, Windows.Forms.DataSourceUpdateMode.OnPropertyChanged)
+        Me.BLookUpEditSklad.DataBindings.Add("EditValue", Me.EditCollection, NameOf(Data.tSkladovaPozicia.Sklad), True, Windows.Forms.DataSourceUpdateMode.OnPropertyChanged)
         Me.BLookUpEditSklad.Properties.DataSource = SkladCollection
 
         InitPanels()

@@ -39,8 +39,8 @@ Public Class EditSuvisiacaOrganizaciaOstatne : Inherits Fw.Win._frmEditDetail
                 ' number.
                 Me.Text = CType(CType(ParentPanel, uPanelGridKlienti).TypZobrazenia, Data.tSuvisiacaOrganizacia.eTypSuvisiacejOrganizacie).ToString
 
-                BGridLookUpEditXnoKontaktOsoba.jeViditelny = AplikaciaData.DajViditelnost(Data.Konstanty.Modul_CrmModulyOsoby)
-                BindXpoGridLookup(BGridLookUpEditXnoKontaktOsoba, tOsoba.FieldsZoznamOsoba.CeleMeno.PropertyName, New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOsoba)), NameOf(tSuvisiacaOrganizacia.KontaktOsoba) & "!", New String() {tOsoba.Fields.Titul.Titul.PropertyName, tOsoba.Fields.Meno.PropertyName, tOsoba.Fields.Priezvisko.PropertyName, tOsoba.Fields.Funkcia.PropertyName})
+                BGridLookUpEditXnoKontaktOsoba.jeViditelny = AplikaciaData.DajViditelnost(NameOf(Data.tNastaveniaEcoSunGlobal.CrmModulyOsoby))
+                BindXpoGridLookup(BGridLookUpEditXnoKontaktOsoba, tOsoba.Fields.CeleMeno.PropertyName, New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOsoba)), NameOf(tSuvisiacaOrganizacia.KontaktOsoba) & "!", New String() {tOsoba.Fields.Titul.Titul.PropertyName, tOsoba.Fields.Meno.PropertyName, tOsoba.Fields.Priezvisko.PropertyName, tOsoba.Fields.Funkcia.PropertyName})
                 LayoutControlItem8.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
                 BindXpoLookup(BLookUpEditXpcStupen, NameOf(tStupenPravo.Nazov), New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(tStupenPravo)), NameOf(tSuvisiacaOrganizacia.Stupen) & "!", New String() {NameOf(tStupenPravo.Nazov)})

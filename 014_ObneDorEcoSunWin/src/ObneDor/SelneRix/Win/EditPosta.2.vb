@@ -90,7 +90,7 @@ Partial Public Class EditPosta
         ' Without a configured template, nothing is sent and no warning is shown.
         If Not String.IsNullOrEmpty(sablonaNovaPosta) Then
 
-            DajTeloAPredmetSablony(AplikaciaData, EditCollection, teloNP, popisNP, "MailyMerge_NovaPosta.rtf", sablonaNovaPosta, True, "Listová pošta", False)
+            MailyMerge.DajTeloAPredmetSablony(AplikaciaData, EditCollection, teloNP, popisNP, "MailyMerge_NovaPosta.rtf", sablonaNovaPosta, True, "Listová pošta", False)
             Dim listsubory As New List(Of FileInfo)
             listsubory.Add(DataSpolFun.UrobSosSubor(EditObject))
             For Each p As tPriloha In EditObjectPosta.Prilohy
@@ -108,9 +108,9 @@ Partial Public Class EditPosta
             listsubory.CopyTo(pole)
 
             If pole.Count > 0 Then
-                MailySelneRix.Posli(komu, String.Empty, String.Empty, popisNP, teloNP, eMailyFormatTela.OznacenyText, eMailySposobOdoslania.ObycajnyMail, pole)
+                MailyEcoSun.Posli(komu, String.Empty, String.Empty, popisNP, teloNP, eMailyFormatTela.OznacenyText, eMailySposobOdoslania.ObycajnyMail, pole)
             Else
-                MailySelneRix.Posli(komu, String.Empty, String.Empty, popisNP, teloNP, eMailyFormatTela.OznacenyText, eMailySposobOdoslania.ObycajnyMail, New FileInfo() {})
+                MailyEcoSun.Posli(komu, String.Empty, String.Empty, popisNP, teloNP, eMailyFormatTela.OznacenyText, eMailySposobOdoslania.ObycajnyMail, New FileInfo() {})
             End If
         End If
     End Sub

@@ -6,7 +6,7 @@ Public Class EditSmennost : Inherits Fw.Win._frmEditDetail
         InitializeComponent()
     End Sub
 
-    Public Sub New(ByVal lAppData As Win.AplikaciaWinSelneRix)
+    Public Sub New(ByVal lAppData As AplikaciaWinSelneRix)
         InitializeComponent()
     End Sub
 
@@ -30,12 +30,12 @@ Public Class EditSmennost : Inherits Fw.Win._frmEditDetail
     End Sub
 
     Private Sub InitValues()
-        Me.BindImageComboBoxEditEnum(Me.BImageComboBoxEditSmennost, GetType(Data.eSmennost), "Smennost", False)
+        Me.BindImageComboBoxEditEnum(Me.BImageComboBoxEditSmennost, GetType(EcoSun.Data.eSmennost), "Smennost", False)
         Me.BindXpoDateEdit(Me.BDateEditDatumOd, "DatumOd")
         Me.BindXpoDateEdit(Me.BDateEditDatumDo, "DatumDo")
         ' Runs after binding, so the default of one shift is set on the already bound editor.
         If EditMod = EditMod.Insert Then
-            BImageComboBoxEditSmennost.EditValue = Data.eSmennost.Jedna
+            BImageComboBoxEditSmennost.EditValue = EcoSun.Data.eSmennost.Jednosmenná
         End If
     End Sub
 
@@ -45,8 +45,8 @@ Public Class EditSmennost : Inherits Fw.Win._frmEditDetail
     ''' </summary>
     Private Sub NastavEditObjekt()
         If EditMod = EditMod.Insert Then
-            CType(Me.EditObject, Data.tSmennost).Zariadenie = CType(Me.ParentObject, Data.tZariadenie)
-            CType(Me.EditObject, Data.tSmennost).Oid = Guid.NewGuid
+            CType(Me.EditObject, EcoSun.Data.tSmennost).Zariadenie = CType(Me.ParentObject, EcoSun.Data.tZariadenie)
+            CType(Me.EditObject, EcoSun.Data.tSmennost).Oid = Guid.NewGuid
         End If
     End Sub
 

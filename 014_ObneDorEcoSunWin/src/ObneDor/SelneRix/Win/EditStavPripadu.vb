@@ -18,7 +18,7 @@ Public Class EditStavPripadu
     Private Sub InitProperties()
         BindXpoTextEdit(BTextEditNazov, "Stav")
         BindXpoTextEdit(BTextEditPopis, "Popis")
-        BindImageComboBoxEditEnum(BLookUpEditTyp, GetType(SelneRix.Data.eTypPripaduStav), "Typ", False)
+        BindImageComboBoxEditEnum(BLookUpEditTyp, GetType(EcoSun.Data.eTypPripaduStav), "Typ", False)
         BindXpoTextEdit(BCalcEditPercenta, "HotovePercent")
 
     End Sub
@@ -28,7 +28,7 @@ Public Class EditStavPripadu
         If Me.EditMod = Fw.Win.EditMod.[New] Then
             ' A new status takes its type from the criteria of the parent collection, so it
             ' matches the type filtering the list it was opened from.
-            CType(Me.EditObject, SelneRix.Data.tStavPripadu).Typ = Fw.Data.GlobalData.DajTypZCriteria(Me.ParentCollection)
+            CType(Me.EditObject, EcoSun.Data.tStavPripadu).Typ = Fw.Data.GlobalData.DajTypZCriteria(Me.ParentCollection)
         End If
     End Sub
 

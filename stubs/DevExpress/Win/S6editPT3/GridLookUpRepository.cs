@@ -1,0 +1,9 @@
+// Stands in for RepositoryItemGridLookUpEdit.RepositoryItems (DevExpress.XtraEditors.Repository): the editors kept
+// for the columns of the lookup's popup grid (EditUlohaBase adds the picture combo its column shows).
+namespace DevExpress.XtraEditors.Repository
+{
+    public partial class RepositoryItemGridLookUpEdit
+    {
+        public RepositoryItemCollection RepositoryItems { get; } = new RepositoryItemCollection();
+    }
+}
