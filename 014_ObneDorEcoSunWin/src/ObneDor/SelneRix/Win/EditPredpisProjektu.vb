@@ -83,7 +83,7 @@ Namespace Global.ObneDor.SelneRix.Win
                 )
 
                 uPanelGrid.SetImageComboPicturesInColumnEnum(lTypeofEnumPre_Icon, Me.ImageComboBoxEditTyp,
-                    New String() {"Project_Centre1", "BO_Lead", "BO_servis", "document-check", "zakazka", "reklamacia"}, My.Resources.ResourceManager)
+                    New String() {"Project_Centre1", "BO_Lead", "BO_servis", "document-check", "zakazka", "reklamacia"}, Global.ObneDor.EcoSun.Win.My.Resources.ResourceManager)
                 ' In Pravnik or Bukna mode the type is shown as eTypSpisu and cannot be changed
                 ' here.
                 If CType(Me.AplikaciaData, AplikaciaDataSelnerix).SpolocneAppData.Pravnik Or CType(Me.AplikaciaData, AplikaciaDataSelnerix).SpolocneAppData.Bukna Then

@@ -506,17 +506,17 @@ Public Class EditVypocetSpotov
         ' CDate of an empty editor value gives the default Date, which equals Nothing, so a
         ' missing date is caught here.
         If datumOd = Nothing Then
-            Info.Vystraha(My.Resources.Pro_EditPracaPoDnoch_ZadajteDatumOd)
+            Info.Vystraha(Global.ObneDor.EcoSun.Win.My.Resources.Pro_EditPracaPoDnoch_ZadajteDatumOd)
             Exit Sub
         End If
 
         If datumDo = Nothing Then
-            Info.Vystraha(My.Resources.Pro_EditPracaPoDnoch_ZadajteDatumDo)
+            Info.Vystraha(Global.ObneDor.EcoSun.Win.My.Resources.Pro_EditPracaPoDnoch_ZadajteDatumDo)
             Exit Sub
         End If
 
         If datumOd > datumDo Then
-            Info.Vystraha(My.Resources.Pro_EditPracaPoDnoch_DatumOdMusiBytMensiAleboRovnyAkoDatumDo)
+            Info.Vystraha(Global.ObneDor.EcoSun.Win.My.Resources.Pro_EditPracaPoDnoch_DatumOdMusiBytMensiAleboRovnyAkoDatumDo)
             Exit Sub
         End If
 
@@ -530,7 +530,7 @@ Public Class EditVypocetSpotov
 
         'Ak nie je vybraný minimálne jeden panel
         If (pocetKategoriiLED = 0 And pocetKategoriiLCD = 0) Then
-            Info.Vystraha(My.Resources.Pro_EditVypocetSpotov_VyberteAsponJedenPanel)
+            Info.Vystraha(Global.ObneDor.EcoSun.Win.My.Resources.Pro_EditVypocetSpotov_VyberteAsponJedenPanel)
             Exit Sub
         End If
 
@@ -667,7 +667,7 @@ Public Class EditVypocetSpotov
 
         Dim openFileDialog As OpenFileDialog = New OpenFileDialog()
         openFileDialog.InitialDirectory = lUUID
-        openFileDialog.Filter = My.Resources.Pro_EditVypocetSpotov_XLSSuboryXlsXlsx
+        openFileDialog.Filter = Global.ObneDor.EcoSun.Win.My.Resources.Pro_EditVypocetSpotov_XLSSuboryXlsXlsx
         openFileDialog.FilterIndex = 1
         openFileDialog.FileName = "VypocetSpotov.xlsx"
 

@@ -196,17 +196,17 @@ Public Class EditVytazenostObrazoviek
         ' An empty editor yields Nothing, which CDate turns into the default Date; comparing with
         ' Nothing catches that case.
         If lDatumOd = Nothing Then
-            Info.Vystraha(My.Resources.Pro_EditPracaPoDnoch_ZadajteDatumOd)
+            Info.Vystraha(Global.ObneDor.EcoSun.Win.My.Resources.Pro_EditPracaPoDnoch_ZadajteDatumOd)
             Exit Sub
         End If
 
         If lDatumDo = Nothing Then
-            Info.Vystraha(My.Resources.Pro_EditPracaPoDnoch_ZadajteDatumDo)
+            Info.Vystraha(Global.ObneDor.EcoSun.Win.My.Resources.Pro_EditPracaPoDnoch_ZadajteDatumDo)
             Exit Sub
         End If
 
         If lDatumOd > lDatumDo Then
-            Info.Vystraha(My.Resources.Pro_EditPracaPoDnoch_DatumOdMusiBytMensiAleboRovnyAkoDatumDo)
+            Info.Vystraha(Global.ObneDor.EcoSun.Win.My.Resources.Pro_EditPracaPoDnoch_DatumOdMusiBytMensiAleboRovnyAkoDatumDo)
             Exit Sub
         End If
 
@@ -217,16 +217,16 @@ Public Class EditVytazenostObrazoviek
         pocetCheckedItemsLCD = BListBoxLCD.CheckedItems.Count
 
         If pocetCheckedItemsLED = 0 And pocetCheckedItemsLCD = 0 Then
-            Info.Vystraha(My.Resources.Pro_EditVypocetSpotov_VyberteAsponJedenPanel)
+            Info.Vystraha(Global.ObneDor.EcoSun.Win.My.Resources.Pro_EditVypocetSpotov_VyberteAsponJedenPanel)
             Exit Sub
         End If
 
         ' The plural title is used when more than one screen is checked across both lists
         ' together.
         If (pocetCheckedItemsLED + pocetCheckedItemsLCD) > 1 Then
-            lText = My.Resources.Pro_EditVytazenostObrazoviek_VyuzitieObrazoviek
+            lText = Global.ObneDor.EcoSun.Win.My.Resources.Pro_EditVytazenostObrazoviek_VyuzitieObrazoviek
         Else
-            lText = My.Resources.Pro_EditVytazenostObrazoviek_VyuzitieObrazovky
+            lText = Global.ObneDor.EcoSun.Win.My.Resources.Pro_EditVytazenostObrazoviek_VyuzitieObrazovky
         End If
 
         For Each rv As DataRowView In BListBoxLED.CheckedItems
