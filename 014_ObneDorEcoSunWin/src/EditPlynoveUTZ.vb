@@ -42,31 +42,31 @@ Public Class EditPlynoveUTZ
         BindXpoTextEdit(BTextEditEANEvidencneCislo, NameOf(tZariadenie.EvidencneCislo))
         BindXpoTextEdit(BTextEditNazov, NameOf(tZariadenie.Nazov))
         BindXpoTextEdit(BTextEditVyrobneCislo, NameOf(tZariadenie.SerioveCislo))
-        BindXpoLookup(BLookUpEditXnoSkupina, NameOf(tZariadenie.SkupinaKod), New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaUtz), CriteriaOperator.Parse(NameOf(tSkupinaUtz.DruhUtz) & " = ?", EnumDruhUTZ.Plynové)), NameOf(tZariadenie.SkupinaUtz) & "!", {NameOf(tSkupinaUtz.SkupinaKod), NameOf(tSkupinaUtz.SkupinaNazov)})
+        BindXpoLookup(BLookUpEditXnoSkupina, NameOf(tSkupinaUtz.SkupinaKod), New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaUtz), CriteriaOperator.Parse(NameOf(tSkupinaUtz.DruhUtz) & " = ?", EnumDruhUTZ.Plynové)), NameOf(tZariadenie.SkupinaUtz) & "!", {NameOf(tSkupinaUtz.SkupinaKod), NameOf(tSkupinaUtz.SkupinaNazov)})
         BindXpoDateEdit(BDateEditDatumZaradenia, NameOf(tZariadenie.DatumZaradenia))
         BindXpoGridLookup(BGridLookUpEditXnoOrganizacia, NameOf(tOrganizacia.Nazov), New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOrganizacia)), NameOf(tZariadenie.Organizacia) & "!", {NameOf(tOrganizacia.Nazov), tOrganizacia.Fields.PostovaAdresa.CelaAdresa.PropertyName}, 0)
         BindXpoGridLookup(BGridLookUpEditXnoPrevadzka, NameOf(tPrevadzka.Nazov), New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tPrevadzka)), NameOf(tZariadenie.Prevadzka) & "!", {NameOf(tPrevadzka.Nazov)}, 0)
-        BindXpoLookup(BLookUpEditXnoUmiestnenie, NameOf(tUmiestnenie.Popis), New XPCollectionSun(EditUnitOfWork, GetType(tUmiestnenie)), NameOf(tZariadenie.UmiestnenieObjekt) & "!", {NameOf(tUmiestnenie.Popis)})
+        BindXpoLookup(BLookUpEditXnoUmiestnenie, NameOf(tUmiestnenie.Popis), New XPCollectionSun(EditUnitOfWork, GetType(tUmiestnenie)), NameOf(tUtzZariadeniePlynove.UmiestnenieObjekt) & "!", {NameOf(tUmiestnenie.Popis)})
         BindXpoTextEdit(BTextEditRokVyroby, NameOf(tZariadenie.RokVyroby))
         BindXpoTextEdit(BTextEditVyrobca, NameOf(tZariadenie.Vyrobca))
         BindXpoTextEdit(BTextEditTypoveOznacenie, NameOf(tZariadenie.TypoveOznacenie))
         BindXpoTextEdit(BTextEditPopisZariadenia, NameOf(tZariadenie.Popis))
         BindXpoLookup(BLookUpEditXnoZodpovedny, NameOf(tUzivatel.LoginMeno), New XPCollectionSun(EditUnitOfWork, GetType(tUzivatel)), NameOf(tZariadenie.Technik) & "!", {NameOf(tUzivatel.LoginMeno), NameOf(tUzivatel.Priezvisko), NameOf(tUzivatel.Meno)})
         BindXpoLookup(BLookUpEditXnoStav, NameOf(tStavZariadenia.Nazov), New XPCollectionSun(EditUnitOfWork, GetType(tStavZariadenia)), NameOf(tZariadenie.Stav) & "!", {NameOf(tStavZariadenia.Nazov)})
-        BindXpoCheckEdit(BCheckEditVyhovujePrevadzke, NameOf(tZariadenie.VyhovujePrevadzke))
+        BindXpoCheckEdit(BCheckEditVyhovujePrevadzke, NameOf(tUtzZariadeniePlynove.VyhovujePrevadzke))
 
         '------------------------harmonogram prehliadok------------------------------
         BXtraTabPageHarmonogram.AddPanel(panelHarmonogram, LayNew)
         ' The schedule panel is built when the form is constructed, not on first tab activation,
         ' so its ZmenaRiadkovGridu event is wired before the user opens the tab.
-        panelHarmonogram.InitAsChildEdit(EditObject, NameOf(tZariadenie.DefiniciePrehliadok), Nothing, AplikaciaWin, True, Nothing, True)
+        panelHarmonogram.InitAsChildEdit(EditObject, NameOf(tUtzZariadeniePlynove.DefiniciePrehliadok), Nothing, AplikaciaWin, True, Nothing, True)
     End Sub
 
     Private Sub BXtraTabControl1_InitVisibility(ByVal tabControl As bXtraTabControl) Handles BXtraTabControl1.InitVisibility
         ' Inspections and faults share the same access right, so both tabs are shown or hidden
         ' together.
-        BXtraTabPagePrehliadky.Visibility = AplikaciaData.DajViditelnost(NameOf(PristupoveUcty.UtzModulyPrehliadky))
-        BXtraTabPagePoruchy.Visibility = AplikaciaData.DajViditelnost(NameOf(PristupoveUcty.UtzModulyPrehliadky))
+        BXtraTabPagePrehliadky.Visibility = AplikaciaData.DajViditelnost(NameOf(tNastaveniaEcoSunGlobal.UtzModulyPrehliadky))
+        BXtraTabPagePoruchy.Visibility = AplikaciaData.DajViditelnost(NameOf(tNastaveniaEcoSunGlobal.UtzModulyPrehliadky))
     End Sub
 
     ''' <summary>
@@ -92,7 +92,7 @@ Public Class EditPlynoveUTZ
         ElseIf NamePage = BXtraTabPagePrehliadky.Name Then
             Dim pnlPrehliadky As New uPanelGridPrehliadkyUTZ
             page.AddPanel(pnlPrehliadky, LayNew)
-            pnlPrehliadky.InitAsChildEdit(EditObject, NameOf(tZariadenie.Prehliadky), Nothing, AplikaciaWin, True, Nothing, True)
+            pnlPrehliadky.InitAsChildEdit(EditObject, NameOf(tUtzZariadeniePlynove.Prehliadky), Nothing, AplikaciaWin, True, Nothing, True)
 
         ElseIf NamePage = BXtraTabPagePoruchy.Name Then
             Dim pnlPoruchy As New uPanelGridPoruchyUTZ
@@ -130,7 +130,7 @@ Public Class EditPlynoveUTZ
 
         SkryLayoutItem(BGridLookUpEditXnoPrevadzka, LayoutControlItemPrevadzka)
         ' The schedule button follows the same access right as the inspections tab.
-        SkryLayoutItemForButton(BSimpleButtonHarmonogramPrehliadok, LayoutControlItemTlacidloHarmonogram, NameOf(PristupoveUcty.UtzModulyPrehliadky))
+        SkryLayoutItemForButton(BSimpleButtonHarmonogramPrehliadok, LayoutControlItemTlacidloHarmonogram, NameOf(tNastaveniaEcoSunGlobal.UtzModulyPrehliadky))
     End Sub
 
     Private Sub NovyZaznam()
