@@ -20,7 +20,7 @@ Public Class uPanelCisla
         ' Objekt is typed Object, so Telefony, Mobily and Maily are bound late at run time; the
         ' edited object must expose all three or this throws.
         BindXpoLookup(Me.lkpTelefon, "Cislo", Objekt.Telefony, "Telefon!", {"Cislo", "Popis", "OsobaMeno"}, Objekt, 0)
-        lkpTelefon.InitProperties(EditUnitOfWork, ObneDor.EcoSun.Data.eTypCisla.Telefon)
+        lkpTelefon.InitProperties(EditUnitOfWork, ObneDor.EcoSun.Data.eTypCisla.Telefón)
 
         BindXpoLookup(Me.lkpMobil, "Cislo", Objekt.Mobily, "Mobil!", {"Cislo", "Popis", "OsobaMeno"}, Objekt, 0)
         lkpMobil.InitProperties(EditUnitOfWork, ObneDor.EcoSun.Data.eTypCisla.Mobil)

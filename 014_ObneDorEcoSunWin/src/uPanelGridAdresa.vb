@@ -35,7 +35,7 @@ Public Class uPanelGridAdresa
     Private Shared Sub OtvorMapuDx(Adresa As tAdresa, pAppWin As Fw.Win.AplikaciaWin)
         ' Konstanty.MapyOSMConst picks the built-in map class. Both branches then show the same
         ' address.
-        If Konstanty.MapyOSMConst Then
+        If EcoSun.Data.Konstanty.MapyOSMConst Then
             Dim oMapa = New MapaOSM(DirectCast(pAppWin, AplikaciaWinEcoSun), Nothing)
             oMapa.AdresaZobrazit(Adresa)
         Else
@@ -45,7 +45,7 @@ Public Class uPanelGridAdresa
     End Sub
     Private Shared Sub OtvorTrasuDx(pAdresaOd As tAdresa, pAdresaKam As tAdresa, pAppWin As Fw.Win.AplikaciaWin)
 
-        If Konstanty.MapyOSMConst Then
+        If EcoSun.Data.Konstanty.MapyOSMConst Then
             Dim oMapa = New MapaOSM(DirectCast(pAppWin, AplikaciaWinEcoSun), Nothing)
 
             ' If either address is missing, the route quietly does nothing and no warning is

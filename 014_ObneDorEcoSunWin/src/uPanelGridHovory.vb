@@ -491,7 +491,7 @@ Partial Public Class uPanelGridHovory
                 pHovorEdtr = New EditCisloPridel(pEdtPar)
                 pTelCislo = CType(pHovorEdtr.EditObject, tKomunikacneCislo)
                 pTelCislo.Cislo = pSOO
-                pTelCislo.TypCisla = pTelCislo.Session.FindObject(Of tTypCisla)(CriteriaOperator.Parse("TypID=?", eTypCisla.Telefonne))
+                pTelCislo.TypCisla = pTelCislo.Session.FindObject(Of tTypCisla)(CriteriaOperator.Parse("TypID=?", eTypCisla.Telefón))
                 pHovorEdtr.ShowDialog()
                 pHovorEdtr.Dispose()
                 pPocHovor = New XPCollectionSun(pUow, GetType(tHovor),

@@ -48,7 +48,7 @@ Public Class uPanelGridKlienti
     End Sub
 
     Private Sub BarButtonImportObratyPohladavky_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonImportObratyPohladavky.ItemClick
-        Dim import As New ImportEkonDataOASIS(oAplikaciaData, ImportEkonDataOASIS.eAkoStart.eManualne)
+        Dim import As New ImportEkonDataOASIS(oAplikaciaData, ImportEkonDataOASIS.eAkoStart.zVnutra)
         ' The handler is attached only for the duration of this import call, and the splash is
         ' closed after the handler is removed.
         AddHandler import.PriebehImportu, AddressOf PriebehImportuObratov

@@ -212,7 +212,7 @@ Public Class uPanelGridMailingZoznam
             For Each adresa As tMailZoznam In mailing.ZoznamMailov
                 ' Only Odoslany and Koncept addresses are left out, so addresses in Problem or any
                 ' other state are sent again.
-                If adresa.Stav <> EnumStavMailingu.Odoslany AndAlso Not adresa.Stav = EnumStavMailingu.Koncept Then
+                If adresa.Stav <> EnumStavMailingu.Odoslané AndAlso Not adresa.Stav = EnumStavMailingu.Koncept Then
                     FocusedDataObjects.Add(adresa.Oid)
                     docount += 1
                 End If
@@ -375,7 +375,7 @@ Public Class uPanelGridMailingZoznam
                             pravdaNepravda = MailyEcoSun.PosliMailingVratVysledok(True, adresa.MailKontakt.Cislo, String.Empty, String.Empty, adresa.Mailing.Predmet, okopirovanySubor, eMailyFormatTela.HTML, spolocnySposob, prilohy)
                             ZapisVysledokMailingu(adresa, pravdaNepravda, novyOutlook)
                         Catch ex As Exception
-                            adresa.Stav = EnumStavMailingu.Problem
+                            adresa.Stav = EnumStavMailingu.Chyba
                             ' The message is trimmed to the column length reported by
                             ' GetMaxPropertySize. The inner exception is appended and the result
                             ' trimmed again.
@@ -439,10 +439,10 @@ Public Class uPanelGridMailingZoznam
         ' A successful call becomes Koncept with the new Outlook and Odoslany otherwise. A failure
         ' becomes Problem with the returned text as its description.
         If vysledok.Item1 Then
-            adresa.Stav = If(jeKoncept, EnumStavMailingu.Koncept, EnumStavMailingu.Odoslany)
+            adresa.Stav = If(jeKoncept, EnumStavMailingu.Koncept, EnumStavMailingu.Odoslané)
             adresa.PopisStavu = If(jeKoncept, "Koncept odovzdaný novému Outlooku; odoslanie potvrďte v Outlooku.", "OK")
         Else
-            adresa.Stav = EnumStavMailingu.Problem
+            adresa.Stav = EnumStavMailingu.Chyba
             adresa.PopisStavu = Strings.Left(vysledok.Item2, adresa.oAplikaciaData.GetMaxPropertySize(GetType(tMailZoznam), "PopisStavu", False))
         End If
     End Sub

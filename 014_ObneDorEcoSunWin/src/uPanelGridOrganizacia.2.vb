@@ -30,7 +30,7 @@ Partial Public Class uPanelGridOrganizacia
     End Sub
 
     Public Overrides Sub SetBarBackgroundColor()
-        BarBackgroundColor = Konstanty.BackColorOrganizacie
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorOrganizacie
     End Sub
 
 #Region " Pomocne funkcie"
@@ -222,7 +222,7 @@ Partial Public Class uPanelGridOrganizacia
 
     Private Sub BarButtonImportObratyPohladavky_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonImportObratyPohladavky.ItemClick
 
-        Dim import As New ImportEkonDataOASIS(Me.ADE, ImportEkonDataOASIS.eAkoStart.Manualne)
+        Dim import As New ImportEkonDataOASIS(Me.ADE, ImportEkonDataOASIS.eAkoStart.zVnutra)
         ' The handler is attached only for the duration of this synchronous import and detached
         ' afterwards, so the import object keeps no reference to the panel.
         AddHandler import.PriebehImportu, AddressOf PriebehImportuObratov
@@ -259,7 +259,7 @@ Partial Public Class uPanelGridOrganizacia
     End Sub
     Private Sub uPanelGridOrganizacia_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Systemove.IsDesignMode() Then Exit Sub
-        NastavTreeBarItems(String.Format(My.Resources.Strom_0, Konstanty.STR_Organizácie), 5)
+        NastavTreeBarItems(String.Format(My.Resources.Strom_0, EcoSun.Data.Konstanty.STR_Organizácie), 5)
     End Sub
 
     Private Sub BarButtonItemPrevodOrg_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemPrevodOrg.ItemClick
@@ -388,7 +388,7 @@ Partial Public Class uPanelGridOrganizacia
 
         ' Jedna mode imports only the partner identified by the focused organisation's z_r1. The
         ' result is kept so it can be reported after cleanup.
-        Dim res As Boolean = import.DbfImportDodod(ImportVfpEcosun.ImportModeDdod.Jedna, aktOrganizacia.z_r1, False)
+        Dim res As Boolean = import.DbfImportDodod(ImportVfpEcosun.ImportModeDdod.OasisDododAkt, aktOrganizacia.z_r1, False)
         ' KoniecImportu runs before Dispose, to end the import begun by Inicializuj.
         import.KoniecImportu()
         import.Dispose()

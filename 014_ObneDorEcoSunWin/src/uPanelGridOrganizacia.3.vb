@@ -133,7 +133,7 @@ Partial Public Class uPanelGridOrganizacia
     If aListOrg Is Nothing Then Return
     ' The last export folder is kept in the DirVeCsv registry value. When it is empty, the dialog
     ' starts in My Documents.
-    Dim directory As String = CStr(Registry.GetValue(Konstanty.GetRegKeyObneDor(oAplikaciaData), "DirVeCsv", ""))
+    Dim directory As String = CStr(Registry.GetValue(Fw.Data.Konstanty.GetRegKeyObneDor(oAplikaciaData), "DirVeCsv", ""))
     If String.IsNullOrEmpty(directory) Then directory = Retazce.AddBs(My.Computer.FileSystem.SpecialDirectories.MyDocuments)
 
     Dim fb As New FolderBrowserDialog
@@ -225,7 +225,7 @@ Partial Public Class uPanelGridOrganizacia
         Systemove.OtvorPriecinok(fb.SelectedPath, ProcessWindowStyle.Normal)
       End If
     End If
-    Registry.SetValue(Konstanty.GetRegKeyObneDor(oAplikaciaData), "DirVeCsv", fb.SelectedPath)
+    Registry.SetValue(Fw.Data.Konstanty.GetRegKeyObneDor(oAplikaciaData), "DirVeCsv", fb.SelectedPath)
 
     RefreshGrid()
 

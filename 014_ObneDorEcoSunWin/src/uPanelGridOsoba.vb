@@ -21,7 +21,7 @@ Public Class uPanelGridOsoba
 #Region "Overrides override override"
 
     Public Overrides Sub SetBarBackgroundColor()
-        BarBackgroundColor = Konstanty.BackColorOsoby
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorOsoby
     End Sub
 
     Public Overrides Sub posliEmailom()
@@ -40,7 +40,7 @@ Public Class uPanelGridOsoba
             ' Exact type match, so a form derived from GridOsoba, or no parent form at all, gets
             ' no tree menu.
             If Me.ParentForm?.GetType() Is GetType(GridOsoba) Then
-                NastavTreeBarItems(String.Format(ml_string(2448, "Strom {0}"), Konstanty.STR_Osoby), 5)
+                NastavTreeBarItems(String.Format(ml_string(2448, "Strom {0}"), EcoSun.Data.Konstanty.STR_Osoby), 5)
             End If
         End If
     End Sub

@@ -27,7 +27,7 @@ Public Class uPanelGridPlanovanieUdrzby
     ''' Field initializers run before the constructor body, so this is set when New copies it into
     ''' FixCriteria. It matches only Cmms tasks of planned-maintenance type.
     ''' </summary>
-    Public CriteriaPlanovanieUdrzby As CriteriaOperator = CriteriaOperator.Parse("Cmms = True And TypUdrzby = ?", eTypUdrzby.Planovana_Udrzba)
+    Public CriteriaPlanovanieUdrzby As CriteriaOperator = CriteriaOperator.Parse("Cmms = True And TypUdrzby = ?", eTypUdrzby.Plánovaná)
 #End Region
 
     Private Sub uPanelGridPlanovanieUdrzby_Load(sender As Object, e As EventArgs) Handles Me.Load

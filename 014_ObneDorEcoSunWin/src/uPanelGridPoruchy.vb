@@ -14,7 +14,7 @@ Public Class uPanelGridPoruchy
     ''' Applied through NastavCriteriaPanelu, not in the constructor. It lists only Cmms tasks of
     ''' breakdown type.
     ''' </summary>
-    Public CriteriaPoruchy As CriteriaOperator = CriteriaOperator.Parse("Cmms = True And TypUdrzby = ?", eTypUdrzby.Porucha)
+    Public CriteriaPoruchy As CriteriaOperator = CriteriaOperator.Parse("Cmms = True And TypUdrzby = ?", eTypUdrzby.Neplánovaná)
 #End Region
 
     Public Overrides Sub SetBarBackgroundColor()

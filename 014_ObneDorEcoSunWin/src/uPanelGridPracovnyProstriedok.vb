@@ -84,7 +84,7 @@ Public Class uPanelGridPracovnyProstriedok
                 ' Only with this licence are people whose employment has ended refused. They get
                 ' no date and no document.
                 If oAplikaciaData.Licencie.AppPam Then
-                    If oopp.Osoba.ZamestanecAktivnyPP = enumAktivnyZamestnanec.NeaktivnyRP Then
+                    If oopp.Osoba.ZamestanecAktivnyPP = enumAktivnyZamestnanec.Neaktívny Then
                         Fw.Win.Info.Zakaz(String.Format(My.Resources.Pro_uPanelGridPracovnyProstriedok_Pracovnik0MaSkoncenyPracovnyPomer, oopp.Osoba.CeleMenoBezFunkcie))
                         Continue For
                     End If
@@ -363,7 +363,7 @@ Public Class uPanelGridPracovnyProstriedok
                 CriteriaVyber = Nothing
             Else
                 ' Unchecked hides only people with ended employment. A null status stays visible.
-                CriteriaVyber = CriteriaOperator.Parse("IsNull(Osoba.ZamestanecAktivnyPP) or Osoba.ZamestanecAktivnyPP<>?", enumAktivnyZamestnanec.NeaktivnyRP)
+                CriteriaVyber = CriteriaOperator.Parse("IsNull(Osoba.ZamestanecAktivnyPP) or Osoba.ZamestanecAktivnyPP<>?", enumAktivnyZamestnanec.Neaktívny)
             End If
 
         End Sub

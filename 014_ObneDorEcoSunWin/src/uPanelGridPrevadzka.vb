@@ -21,7 +21,7 @@ Public Class uPanelGridPrevadzka
 #Region "Overrides override override"
 
     Public Overrides Sub SetBarBackgroundColor()
-        BarBackgroundColor = Konstanty.BackColorPrevadzky
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPrevadzky
     End Sub
 
     Public Overrides Sub posliEmailom()

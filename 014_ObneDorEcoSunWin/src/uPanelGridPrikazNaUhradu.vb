@@ -298,7 +298,7 @@ Public Class uPanelGridPrikazNaUhradu
                     Else
                         ' Approval is enforced only when the document has an approval state. A
                         ' missing document or missing state passes.
-                        If Me.SaldoPrikaz.Saldo?.Doklad?.Schvalenie IsNot Nothing AndAlso Me.SaldoPrikaz.Saldo?.Doklad?.Schvalenie <> EcoSun.Data.eWfsStavZaznamu.Schvaleny Then
+                        If Me.SaldoPrikaz.Saldo?.Doklad?.Schvalenie IsNot Nothing AndAlso Me.SaldoPrikaz.Saldo?.Doklad?.Schvalenie <> EcoSun.Data.eWfsStavZaznamu.Schválené Then
                             Info.Vystraha("Doklad nie je schválený!")
                             Return False
                         End If
@@ -339,7 +339,7 @@ Public Class uPanelGridPrikazNaUhradu
                 ' at 0, so an amount the user typed is never overwritten.
                 If Me.SaldoPrikaz.Saldo.PredpisSkonto > 0 Then
                     Select Case SaldoPrikaz.Saldo.SkontoDatum
-                        Case eSkontoDatum.DatumPrijatiaOdoslania
+                        Case eSkontoDatum.OdDatumuPrijatia
                             If TypeOf Me.SaldoPrikaz.Saldo.Doklad Is tDokladPE Then
                                 ' Here the discount window runs SkontoDni days after DatumP. With
                                 ' DatumP on the 1st and SkontoDni 10, it applies through the 11th.
@@ -352,11 +352,11 @@ Public Class uPanelGridPrikazNaUhradu
                                 End If
                             End If
 
-                        Case eSkontoDatum.Datumvystavenia
+                        Case eSkontoDatum.OdDatumuVystavenia
                             If Now.Date <= CType(Me.SaldoPrikaz.Saldo.Doklad.DatumV, Date).AddDays(Me.SaldoPrikaz.Saldo.SkontoDni).Date Then
                                 SaldoPrikaz.Poslat = SaldoPrikaz.TrebaUhraditPoSkonte
                             End If
-                        Case eSkontoDatum.SplatnostX
+                        Case eSkontoDatum.PredDatumomSplatnosti
 
                             ' Due-date discount holds only when paying at least SkontoDni days
                             ' before the due date. With a due date of the 20th and SkontoDni 5, it

@@ -57,17 +57,17 @@ Partial Public Class uPanelGridProjekt
         ' Types not listed here, including Undefined, leave the bar colour as it was.
         Select Case Typ
             Case eTypPripadu.Obchod
-                BarBackgroundColor = Konstanty.BackColorPripadObchod
+                BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadObchod
             Case eTypPripadu.Projekt
-                BarBackgroundColor = Konstanty.BackColorPripadProjekt
+                BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadProjekt
             Case eTypPripadu.Servis
-                BarBackgroundColor = Konstanty.BackColorPripadServis
-            Case eTypPripadu.Schvalovanie
-                BarBackgroundColor = Konstanty.BackColorPripadSchvalovanie
-            Case eTypPripadu.Zakazka
-                BarBackgroundColor = Konstanty.BackColorPripadZakazka
-            Case eTypPripadu.Reklamacia
-                BarBackgroundColor = Konstanty.BackColorPripadReklamacia
+                BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadServis
+            Case eTypPripadu.Schvaľovanie
+                BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadSchvalovanie
+            Case eTypPripadu.Zákazka
+                BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadZakazka
+            Case eTypPripadu.Reklamácia
+                BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPripadReklamacia
         End Select
     End Sub
     Private Sub uPanelGridProjekt_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -78,7 +78,7 @@ Partial Public Class uPanelGridProjekt
 
             ' Throws if the parent form is not a bXtraForm or the data is not AplikaciaDataEcosun.
             Dim oAppData As AplikaciaDataEcosun = CType(CType(ParentForm, bXtraForm).AplikaciaWin.AplikaciaData, AplikaciaDataEcosun)
-            If Typ = eTypPripadu.Zakazka Then
+            If Typ = eTypPripadu.Zákazka Then
 
 
                 If ParentbXtraForm.AplikaciaData.DajViditelnost("FenrevelModulyZapozicky") Then
@@ -174,7 +174,7 @@ Partial Public Class uPanelGridProjekt
                 End If
 
                 ' With an Undefined panel type the new case keeps the type it was created with.
-                If Typ <> eTypPripadu.Undefined Then
+                If Typ <> eTypPripadu.Nič Then
 
 
                     ' Under Brarotor the panel's own Typ is overwritten, not just the new case, so

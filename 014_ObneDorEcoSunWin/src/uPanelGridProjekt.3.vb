@@ -379,38 +379,38 @@ Partial Public Class uPanelGridProjekt
             ' other types keep the previous value.
             If oAplikaciaData.ROT.Aplikacia = eAplikaciaTyp.CRM Then
                 Select Case Typ
-                    Case eTypPripadu.ObchodnyPripad
+                    Case eTypPripadu.Obchod
                         AkyModulViditelnost = "CrmModulyObchodnePripady"
                     Case eTypPripadu.Projekt
                         AkyModulViditelnost = "CrmModulyProjekty"
                     Case eTypPripadu.Servis
                         AkyModulViditelnost = "CrmModulyServisnePripady"
-                    Case eTypPripadu.Schvalovanie
+                    Case eTypPripadu.Schvaľovanie
                         AkyModulViditelnost = "CrmModulySchvalovanie"
-                    Case eTypPripadu.Zakazka
+                    Case eTypPripadu.Zákazka
                         AkyModulViditelnost = "CrmModulyZakazky"
-                    Case eTypPripadu.Reklamacia
+                    Case eTypPripadu.Reklamácia
                         AkyModulViditelnost = "CrmModulyReklamacie"
                 End Select
             ElseIf oAplikaciaData.ROT.Aplikacia = eAplikaciaTyp.FENREVEL Then
                 Select Case Typ
-                    Case eTypPripadu.Reklamacia
+                    Case eTypPripadu.Reklamácia
                         AkyModulViditelnost = "FenrevelModulyReklamacie"
                 End Select
 
             Else
                 Select Case Typ
-                    Case eTypPripadu.ObchodnyPripad
+                    Case eTypPripadu.Obchod
                         AkyModulViditelnost = "ProModulyObchodnePripady"
                     Case eTypPripadu.Projekt
                         AkyModulViditelnost = "ProModulyProjekty"
                     Case eTypPripadu.Servis
                         AkyModulViditelnost = "ProModulyServisnePripady"
-                    Case eTypPripadu.Schvalovanie
+                    Case eTypPripadu.Schvaľovanie
                         AkyModulViditelnost = "ProModulySchvalovanie"
-                    Case eTypPripadu.Zakazka
+                    Case eTypPripadu.Zákazka
                         AkyModulViditelnost = "ProModulyZakazky"
-                    Case eTypPripadu.Reklamacia
+                    Case eTypPripadu.Reklamácia
                         AkyModulViditelnost = "ProModulyReklamacie"
                 End Select
 
@@ -421,7 +421,7 @@ Partial Public Class uPanelGridProjekt
         ' applied to them.
         If oAplikaciaData.ROT.Aplikacia = eAplikaciaTyp.Informacie Or oAplikaciaData.ROT.Aplikacia = eAplikaciaTyp.FENREVEL Then
             Select Case Typ
-                Case eTypPripadu.Zakazka
+                Case eTypPripadu.Zákazka
                     Exit Sub
             End Select
         End If

@@ -70,7 +70,7 @@ Partial Public Class uPanelGridProjekt
                     ' Only Oids cross to the workers; objects loaded in oUnitOfWork stay bound to
                     ' that session.
                     Dim oLOid = (From p As tPripad In oLZakazky
-                                 Where p.Typ = eTypPripadu.Zakazka
+                                 Where p.Typ = eTypPripadu.Zákazka
                                  Select p.Oid).ToList
                     Info.Oznam(Pro_uPanelGridProjekt_PrepocetHodnotyZapoziciekPoSkladochBeziNaPozadiPriebehNebude)
                     ' Parallel.ForEach returns only after every job is processed, so the

@@ -178,7 +178,7 @@ Public Class uPanelGridProjektUloha
                 Case -2
                     ' The -2 choice also keeps tasks with no case, because of the isnull branch.
                     Me.CriteriaVyber = DevExpress.Data.Filtering.CriteriaOperator.Parse("Pripad.Typ<>? or isnull(Pripad)",
-                                                                                        eTypPripadu.Obchodny)
+                                                                                        eTypPripadu.Obchod)
                 Case Else
                     ' Keys above zero carry the case type plus 100. For example, 101 filters
                     ' Pripad.Typ = 1 and 104 filters Pripad.Typ = 4. That leaves 0 and the

@@ -30,13 +30,13 @@ Public Class uPanelGridReklamacia
     Private Sub BarButtonZakaznickeReklamacie_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonZakaznickeReklamacie.ItemClick
         Dim fe = New EditReklamacieVyhodnotenie(oAplikaciaWin, Me)
         ' Set before Show.
-        fe.TypReklamacie = eTypReklamacie.Zakaznícka
+        fe.TypReklamacie = eTypReklamacie.Zákaznícka
         fe.Show()
     End Sub
 
     Private Sub BarButtonDodavatelskeReklamacie_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonDodavatelskeReklamacie.ItemClick
         Dim fe = New EditReklamacieVyhodnotenie(oAplikaciaWin, Me)
-        fe.TypReklamacie = eTypReklamacie.Dodavateľská
+        fe.TypReklamacie = eTypReklamacie.Dodávateľská
         fe.Show()
     End Sub
 End Class

@@ -27,7 +27,7 @@ Partial Public Class uPanelGridSaldo
     End Sub
 
     Public Overrides Sub SetBarBackgroundColor()
-        BarBackgroundColor = Konstanty.BackColorSaldo
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorSaldo
     End Sub
 
     Public ReadOnly Property EditSaldo() As tSaldo

@@ -38,7 +38,7 @@ Partial Public Class uPanelGridSaldo
             Dim fp As tSaldo = GetRowPodlaTypu(GridView.GetSelectedRows(i))
 #End Region
             ' Only receivable items get provisions; other agendas are skipped without any entry.
-            If fp.Agenda = eSaldoAgenda.PrijmoveFaktury Then
+            If fp.Agenda = eSaldoAgenda.FaktúryPrijaté Then
                 Dim oOpravnaPolozkaSaldo As New tOpravnaPolozkaSaldo(Uow)
                 oOpravnaPolozkaSaldo.Saldo = fp
                 oOpravnaPolozkaSaldo.Datum = dlg.BDateEditDatumDokladu.DateTime
@@ -163,7 +163,7 @@ Partial Public Class uPanelGridSaldo
                 Dim uhrada As New tSaldoPol(oUow)
                 uhrada.Saldo = notFa
                 uhrada.RokZdroja = oAplikaciaData.ROT.AppRok.Rok
-                uhrada.Typ = eSaldoPolTyp.FaUhrada
+                uhrada.Typ = eSaldoPolTyp.Úhrada
                 uhrada.FormaUhrady = formaUhrady
                 uhrada.Datum = datum
                 uhrada.Ucet = ucet

@@ -86,7 +86,7 @@ Public Class uPanelGridSaldoPol
     End Function
 
     Public Overrides Sub SetBarBackgroundColor()
-        BarBackgroundColor = Konstanty.BackColorSaldo
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorSaldo
     End Sub
 
     Public Overrides Sub PoInit()
@@ -264,7 +264,7 @@ Public Class uPanelGridSaldoPol
             If vSaldopol.Typ = eSaldoPolTyp.Predpis Then
                 EditForm = GetType(EditSaldoPredpis)
 
-            ElseIf vSaldopol.Typ = eSaldoPolTyp.Uhrada Then
+            ElseIf vSaldopol.Typ = eSaldoPolTyp.Úhrada Then
                 EditForm = GetType(EditSaldoUhrada)
             End If
         ElseIf EDP.EditMod = EditMod.Novy Then
@@ -313,7 +313,7 @@ Public Class uPanelGridSaldoPol
 
         ' Only these four agenda values open a source document; for any other agenda nothing
         ' happens.
-        If EditSaldoPol.Saldo.Agenda = -1 Or EditSaldoPol.Saldo.Agenda = eSaldoAgenda.Pohladavka Or EditSaldoPol.Saldo.Agenda = eSaldoAgenda.Zavazok Or EditSaldoPol.Saldo.Agenda = -2 Then
+        If EditSaldoPol.Saldo.Agenda = -1 Or EditSaldoPol.Saldo.Agenda = eSaldoAgenda.InéPohľadávky Or EditSaldoPol.Saldo.Agenda = eSaldoAgenda.InéZaväzky Or EditSaldoPol.Saldo.Agenda = -2 Then
             lParam = New MostikParams
             lParam.ParentObject = EditSaldoPol.Saldo
             MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(oAplikaciaWin, VolbaFENREVEL.MostikDoklad, lParam)
@@ -493,7 +493,7 @@ Public Class uPanelGridSaldoPol
                 For Each objednavka As tDokladOPF2FS In CType(lDoklad, tDokladFS).Objednavky
                     Dim objednavkaObj As tDokladOPF = objednavka.Objednavka
                     If objednavkaObj?.ZdrojDokladOpf IsNot Nothing Then
-                        objednavkaObj.StavOBJ = tDokladOPF.eStavObjednavky.Zrealizovana
+                        objednavkaObj.StavOBJ = tDokladOPF.eStavObjednavky.Vybavena
                         objednavkaObj.SaveAndCommit()
                     End If
                 Next
@@ -1022,7 +1022,7 @@ Public Class uPanelGridSaldoPol
 
         For Each uhrady In (From x As tSaldoPol In n Where x.Uhrada <> 0 Group By DruhPlatidla = x.DruhPlatidla Into Group)
             If uhrady.Group.Count <> 1 Then Throw New Exception("uhrady.Group.Count <> 1")
-            OpravaShopUzavierkyChybajucaPokladna_part3(hlavicka, hlavicka.Saldo, zoznamPlatby, eSaldoPolTyp.Uhrada, uhrady.Group.First)
+            OpravaShopUzavierkyChybajucaPokladna_part3(hlavicka, hlavicka.Saldo, zoznamPlatby, eSaldoPolTyp.Úhrada, uhrady.Group.First)
         Next
 
         'nastav cislo dokladu
@@ -1059,7 +1059,7 @@ Public Class uPanelGridSaldoPol
 
         If ADE.Licencie.AppJU Then
             If PenDenUr IsNot Nothing Then
-                If SaldoTyp = eSaldoPolTyp.Uhrada Then
+                If SaldoTyp = eSaldoPolTyp.Úhrada Then
                     ' First() throws if the payment list has no entry of the item's payment kind.
                     saldoPol.OidPenaznyDennikPol = Fiscal.VratFakturaSaldoPridatPokladnicnyDokladJU(Hlavicka, PenDenUr, ZoznamPlatby, Saldo, saldoPol, saldoPol.Uhrada, saldoPol.DruhPlatidla = eDruhPlatidla.Hotovost, ZoznamPlatby.Where(Function(x) x.Key.Druh = saldoPol.DruhPlatidla).Select(Function(x) x.Key).First())
                 End If

@@ -42,9 +42,9 @@ Public Class uPanelGridSchvalovanie
         Else
             ' The new state is committed before the dialog opens, so the dialog receives a case
             ' already stored as SchvalovaSaNa.
-            konkretnyPripad.StavSchvalovania = ObneDor.EcoSun.Data.eStavSchvalovania.SchvalovaSaNa
+            konkretnyPripad.StavSchvalovania = ObneDor.EcoSun.Data.eStavSchvalovania.Prebieha
             konkretnyPripad.SaveAndCommit()
-            Dim fmEditSchvalovanie As New ObneDor.EcoSun.Win.EditSchvalovanie(Me.Uow, oAplikaciaWin, konkretnyPripad, Me, ObneDor.EcoSun.Data.eStavSchvalovania.SchvalovaSaNa)
+            Dim fmEditSchvalovanie As New ObneDor.EcoSun.Win.EditSchvalovanie(Me.Uow, oAplikaciaWin, konkretnyPripad, Me, ObneDor.EcoSun.Data.eStavSchvalovania.Prebieha)
             fmEditSchvalovanie.ShowDialog()
         End If
     End Sub
@@ -197,16 +197,16 @@ Public Class uPanelGridSchvalovanie
         CriteriaStavSchvalovania = Nothing
         Dim hodnota As String = LokalizujVyberStavu(sender.EditValue.ToString)
         If hodnota = My.Resources.Pro_uPanelGridSchvalovanie_Nezadane Then
-            CriteriaStavSchvalovania = CriteriaOperator.Parse("StavSchvalovania = ?", ObneDor.EcoSun.Data.eStavSchvalovania.NeniAktivnySchvalovatel)
+            CriteriaStavSchvalovania = CriteriaOperator.Parse("StavSchvalovania = ?", ObneDor.EcoSun.Data.eStavSchvalovania.Nezadané)
         End If
         If hodnota = My.Resources.Pro_uPanelGridSchvalovanie_Prebieha Then
-            CriteriaStavSchvalovania = CriteriaOperator.Parse("StavSchvalovania = ?", ObneDor.EcoSun.Data.eStavSchvalovania.SchvalovaSaNa)
+            CriteriaStavSchvalovania = CriteriaOperator.Parse("StavSchvalovania = ?", ObneDor.EcoSun.Data.eStavSchvalovania.Prebieha)
         End If
         If hodnota = My.Resources.Pro_uPanelGridSchvalovanie_Schvalene Then
-            CriteriaStavSchvalovania = CriteriaOperator.Parse("StavSchvalovania = ?", ObneDor.EcoSun.Data.eStavSchvalovania.Schválený)
+            CriteriaStavSchvalovania = CriteriaOperator.Parse("StavSchvalovania = ?", ObneDor.EcoSun.Data.eStavSchvalovania.Schválené)
         End If
         If hodnota = My.Resources.Pro_uPanelGridSchvalovanie_Odmietnute Then
-            CriteriaStavSchvalovania = CriteriaOperator.Parse("StavSchvalovania = ?", ObneDor.EcoSun.Data.eStavSchvalovania.Odmietnutý)
+            CriteriaStavSchvalovania = CriteriaOperator.Parse("StavSchvalovania = ?", ObneDor.EcoSun.Data.eStavSchvalovania.Odmietnuté)
         End If
         ' While UplatnitCriteria is off, the new criterion is only kept and takes effect at the
         ' next NastavCriteriaPanelu.

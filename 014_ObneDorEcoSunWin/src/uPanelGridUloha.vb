@@ -136,7 +136,7 @@ Public Class uPanelGridUloha
 
     Private Sub BarButtonItemPresunut_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemPresunut.ItemClick
         Dim l_Uow As New UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
-        Schvalovanie.HromadneSchvalovanie(l_Uow, Me, EnumStavSchvalovania.Presunuty)
+        Schvalovanie.HromadneSchvalovanie(l_Uow, Me, EnumStavSchvalovania.Presunuté)
     End Sub
 
     Private Sub BarButtonItemReadDocument_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemReadDocument.ItemClick
@@ -198,11 +198,11 @@ Public Class uPanelGridUloha
 
     Private Sub BarButtonItemSchvalit_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemSchvalit.ItemClick
         Dim l_Uow As New UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
-        Schvalovanie.HromadneSchvalovanie(l_Uow, Me, EnumStavSchvalovania.Schvaleny)
+        Schvalovanie.HromadneSchvalovanie(l_Uow, Me, EnumStavSchvalovania.Schválené)
     End Sub
     Private Sub BarButtonItemSchvalitAPosunut_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemSchvalitAPosunut.ItemClick
         Dim l_Uow As New UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
-        Schvalovanie.HromadneSchvalovanie(l_Uow, Me, EnumStavSchvalovania.SchvalenyAPosunuty)
+        Schvalovanie.HromadneSchvalovanie(l_Uow, Me, EnumStavSchvalovania.Schválené_a_posunuté)
     End Sub
     Private Sub BarButtonItemSkryteUlohy_CheckedChanged(sender As Object, e As ItemClickEventArgs) Handles BarCheckItemSkryteUlohy.CheckedChanged
         ZobrazSkryte(Me.BarCheckItemSkryteUlohy.Checked)
@@ -375,7 +375,7 @@ Public Class uPanelGridUloha
                 Dim lForm As New EditCisloPridel(lDetailParam)
                 Dim lNoveCislo As tKomunikacneCislo = CType(lForm.EditObject, tKomunikacneCislo)
                 lNoveCislo.Cislo = lAdresa
-                lNoveCislo.TypCisla = CType(lNoveCislo.Session, UnitOfWorkEcoSun).FindObject(Of tTypCisla)(CriteriaOperator.Parse("TypID=?", eTypCisla.Email))
+                lNoveCislo.TypCisla = CType(lNoveCislo.Session, UnitOfWorkEcoSun).FindObject(Of tTypCisla)(CriteriaOperator.Parse("TypID=?", eTypCisla.Mail))
                 lForm.ShowDialog()
                 lForm.Dispose()
 
@@ -421,15 +421,15 @@ Public Class uPanelGridUloha
                     lAktPripad = CType(lPripad, tPripad)
 
                     Select Case lAktPripad.Typ
-                        Case eTypPripadu.Lead
+                        Case eTypPripadu.Obchod
                             lObrazok = My.Resources.BO_Lead
                         Case eTypPripadu.Servis
                             lObrazok = My.Resources.BO_servis
                         Case eTypPripadu.Projekt
                             lObrazok = My.Resources.Project_Centre1
-                        Case eTypPripadu.Schvalovanie
+                        Case eTypPripadu.Schvaľovanie
                             lObrazok = My.Resources.document_check
-                        Case eTypPripadu.Zakazka
+                        Case eTypPripadu.Zákazka
                             lObrazok = My.Resources.zakazka
                     End Select
 
@@ -502,7 +502,7 @@ Public Class uPanelGridUloha
 
             If EDP.EditMod = EditMod.EmEditovanieDetail Then
                 If DirectCast(EDP.EditObject, tUloha).Cmms Then
-                    If DirectCast(EDP.EditObject, tUloha).TypUdrzby = eTypUdrzby.Planovana Then
+                    If DirectCast(EDP.EditObject, tUloha).TypUdrzby = eTypUdrzby.Plánovaná Then
                         EDP.TypEditForm = GetType(EditPlanovanieUdrzby)
                         Me.EditForm = GetType(EditPlanovanieUdrzby)
                     Else

@@ -71,7 +71,7 @@ Public Class uPanelGridVykony
             EDP.EditObjectType = ObjectType
             If ObjectType Is GetType(tUloha) Then
                 If DirectCast(EDP.EditObject, tUloha).Cmms Then
-                    If DirectCast(EDP.EditObject, tUloha).TypUdrzby = eTypUdrzby.Planovana_Udrzba Then
+                    If DirectCast(EDP.EditObject, tUloha).TypUdrzby = eTypUdrzby.Plánovaná Then
                         EDP.TypEditForm = GetType(EditPlanovanieUdrzby)
                     Else
                         EDP.TypEditForm = GetType(EditPoziadavka)

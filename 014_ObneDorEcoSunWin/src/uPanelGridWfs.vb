@@ -68,7 +68,7 @@ Public Class uPanelGridWfs
         rs.Appearance.Options.HighPriority = True
         ' Parsing with a parameter and calling ToString embeds the enum value in the expression
         ' text.
-        rs.Expression = CriteriaOperator.Parse(String.Format(" {0} = ? ", NameOf(tWfs.Stav)), eWfsStav.Schvaleny).ToString
+        rs.Expression = CriteriaOperator.Parse(String.Format(" {0} = ? ", NameOf(tWfs.Stav)), eWfsStav.Schválené).ToString
         rs.Condition = DevExpress.XtraGrid.FormatConditionEnum.Expression
         rs.Appearance.BackColor = tWfs.Zelena
         rs.Appearance.Options.UseBackColor = True
@@ -77,7 +77,7 @@ Public Class uPanelGridWfs
 
         rs = New Fw.Win.bStyleFormatConditionStatic
         rs.Appearance.Options.HighPriority = True
-        rs.Expression = CriteriaOperator.Parse(String.Format(" {0} = ? ", NameOf(tWfs.Stav)), eWfsStav.Zamietnuty).ToString
+        rs.Expression = CriteriaOperator.Parse(String.Format(" {0} = ? ", NameOf(tWfs.Stav)), eWfsStav.Zamietnuté).ToString
         rs.Condition = DevExpress.XtraGrid.FormatConditionEnum.Expression
         rs.Appearance.BackColor = tWfs.Cervena
         rs.Appearance.Options.UseBackColor = True
@@ -98,8 +98,8 @@ Public Class uPanelGridWfs
             ' started, given its first step (index 0) and committed; otherwise it is left
             ' unchanged.
             If lWfs.Kroky.Count = 0 Then
-                lWfs.Stav = eWfsStav.Nezahajeny
-                lWfs.StavOverenia = eWfsStavOverenia.Vystaveny_Dodavatelom
+                lWfs.Stav = eWfsStav.Nezahájené
+                lWfs.StavOverenia = eWfsStavOverenia.Nezahájené
 
                 lWfs.GenerujKrok(0, Nothing)
                 lWfs.Uow.CommitChanges()

@@ -44,7 +44,7 @@ Partial Public Class uPanelGridWfsKrok
         _style.Appearance.Options.HighPriority = True
         ' Parsing with the enum as a parameter and then calling ToString puts the value into the
         ' expression text, so the rule compares Stav directly to Realizovany.
-        _style.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "Stav"), eWfsStav.Realizovany).ToString()
+        _style.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "Stav"), eWfsStav.Schválené).ToString()
         _style.Condition = FormatConditionEnum.Expression
         _style.Appearance.BackColor = tWfs.Zelena
         _style.Appearance.Options.UseBackColor = True
@@ -54,7 +54,7 @@ Partial Public Class uPanelGridWfsKrok
         ' Same row rule for refused steps, in red.
         _style = New bStyleFormatConditionStatic()
         _style.Appearance.Options.HighPriority = True
-        _style.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "Stav"), eWfsStav.Neodsuhlasene).ToString()
+        _style.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "Stav"), eWfsStav.Zamietnuté).ToString()
         _style.Condition = FormatConditionEnum.Expression
         _style.Appearance.BackColor = tWfs.Cervena
         _style.Appearance.Options.UseBackColor = True

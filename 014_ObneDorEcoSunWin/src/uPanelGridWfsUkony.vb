@@ -45,7 +45,7 @@ Public Class uPanelGridWfsUkony : Inherits uPanelGrid
         xFormatRule.Appearance.Options.HighPriority = True
         ' The "?" placeholder takes the enum value, so the stored expression compares Stav
         ' with Schvalovane.
-        xFormatRule.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "Stav"), eWfsStav.Schvalovane).ToString
+        xFormatRule.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "Stav"), eWfsStav.Schválené).ToString
         xFormatRule.Condition = DevExpress.XtraGrid.FormatConditionEnum.Expression
         xFormatRule.Appearance.BackColor = tWfs.Zelena
         xFormatRule.Appearance.Options.UseBackColor = True
@@ -56,7 +56,7 @@ Public Class uPanelGridWfsUkony : Inherits uPanelGrid
         xFormatRule = New bStyleFormatConditionStatic()
 
         xFormatRule.Appearance.Options.HighPriority = True
-        xFormatRule.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "Stav"), eWfsStav.Neuspesne).ToString
+        xFormatRule.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "Stav"), eWfsStav.Zamietnuté).ToString
         xFormatRule.Condition = DevExpress.XtraGrid.FormatConditionEnum.Expression
         xFormatRule.Appearance.BackColor = tWfs.Cervena
         xFormatRule.Appearance.Options.UseBackColor = True

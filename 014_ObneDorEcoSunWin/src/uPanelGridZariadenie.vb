@@ -10,7 +10,7 @@ Imports ObneDor.Fw.Win
 
 Public Class uPanelGridZariadenie
     Public Overrides Sub SetBarBackgroundColor()
-        BarBackgroundColor = Konstanty.BackColorZariadenie
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorZariadenie
     End Sub
     Public Overrides Sub posliEmailom()
         frmMDIEcoSunMain.posliEmailomObject(oAplikaciaWin, GridView)

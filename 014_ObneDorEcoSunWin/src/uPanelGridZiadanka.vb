@@ -29,7 +29,7 @@ Public Class uPanelGridZiadanka
         ' The enum value is passed as a parameter, and Parse followed by ToString turns it into a
         ' literal in the expression text, so each rule matches exactly one approval state.
         ' HighPriority lets this back colour win over other row appearances.
-        style.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "StavSchvalenia"), New Object() {eWfsStavZaznamu.Neschvalovat}).ToString()
+        style.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "StavSchvalenia"), New Object() {eWfsStavZaznamu.Žiadny}).ToString()
         style.Condition = DevExpress.XtraGrid.FormatConditionEnum.Expression
         style.Appearance.BackColor = Color.FromArgb(255, 240, 210)
         style.Appearance.Options.UseBackColor = True
@@ -38,7 +38,7 @@ Public Class uPanelGridZiadanka
 
         style = New bStyleFormatConditionStatic()
         style.Appearance.Options.HighPriority = True
-        style.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "StavSchvalenia"), New Object() {eWfsStavZaznamu.Schvaleny}).ToString()
+        style.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "StavSchvalenia"), New Object() {eWfsStavZaznamu.Schválené}).ToString()
         style.Condition = DevExpress.XtraGrid.FormatConditionEnum.Expression
         style.Appearance.BackColor = tWfs.Zelena
         style.Appearance.Options.UseBackColor = True
@@ -47,7 +47,7 @@ Public Class uPanelGridZiadanka
 
         style = New bStyleFormatConditionStatic()
         style.Appearance.Options.HighPriority = True
-        style.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "StavSchvalenia"), New Object() {eWfsStavZaznamu.Zamietnuty}).ToString()
+        style.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "StavSchvalenia"), New Object() {eWfsStavZaznamu.Zamietnuté}).ToString()
         style.Condition = DevExpress.XtraGrid.FormatConditionEnum.Expression
         style.Appearance.BackColor = tWfs.Cervena
         style.Appearance.Options.UseBackColor = True

@@ -31,7 +31,7 @@ Public Class uPanelGridZmluvaDodavatel
         oFormatCondition.Appearance.Options.HighPriority = True
         ' The state is passed as a "?" parameter, and ToString turns the criteria into the
         ' expression text this condition stores.
-        oFormatCondition.Expression = CriteriaOperator.Parse(String.Format(" {0} = ? ", "StavSchvalenia"), eWfsStavZaznamu.Schvaleny).ToString
+        oFormatCondition.Expression = CriteriaOperator.Parse(String.Format(" {0} = ? ", "StavSchvalenia"), eWfsStavZaznamu.Schválené).ToString
         oFormatCondition.Condition = DevExpress.XtraGrid.FormatConditionEnum.Expression
         oFormatCondition.Appearance.BackColor = System.Drawing.Color.FromArgb(255, 240, 210)
         oFormatCondition.Appearance.Options.UseBackColor = True
@@ -40,7 +40,7 @@ Public Class uPanelGridZmluvaDodavatel
 
         oFormatCondition = New bStyleFormatConditionStatic
         oFormatCondition.Appearance.Options.HighPriority = True
-        oFormatCondition.Expression = CriteriaOperator.Parse(String.Format(" {0} = ? ", "StavSchvalenia"), eWfsStavZaznamu.Navrh).ToString
+        oFormatCondition.Expression = CriteriaOperator.Parse(String.Format(" {0} = ? ", "StavSchvalenia"), eWfsStavZaznamu.Žiadny).ToString
         oFormatCondition.Condition = DevExpress.XtraGrid.FormatConditionEnum.Expression
         oFormatCondition.Appearance.BackColor = tWfs.Zelena
         oFormatCondition.Appearance.Options.UseBackColor = True
@@ -49,7 +49,7 @@ Public Class uPanelGridZmluvaDodavatel
 
         oFormatCondition = New bStyleFormatConditionStatic
         oFormatCondition.Appearance.Options.HighPriority = True
-        oFormatCondition.Expression = CriteriaOperator.Parse(String.Format(" {0} = ? ", "StavSchvalenia"), eWfsStavZaznamu.NaschvalovaniAprovisionovania).ToString
+        oFormatCondition.Expression = CriteriaOperator.Parse(String.Format(" {0} = ? ", "StavSchvalenia"), eWfsStavZaznamu.Prebieha).ToString
         oFormatCondition.Condition = DevExpress.XtraGrid.FormatConditionEnum.Expression
         oFormatCondition.Appearance.BackColor = tWfs.Cervena
         oFormatCondition.Appearance.Options.UseBackColor = True

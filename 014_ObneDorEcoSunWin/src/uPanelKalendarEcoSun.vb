@@ -680,11 +680,11 @@ Partial Public Class uPanelKalendarEcoSun
             ' task form is used.
             If PrvokUdalostiZKalendara?.Cmms Then
                 Select Case PrvokUdalostiZKalendara.TypUdrzby
-                    Case eTypUdrzby.Porucha
+                    Case eTypUdrzby.Neplánovaná
                         AppForm = New EditPoziadavka(EditParametre)
-                    Case eTypUdrzby.Udržba
+                    Case eTypUdrzby.Plánovaná
                         AppForm = New EditPlanovanieUdrzby(EditParametre)
-                    Case eTypUdrzby.Pravidelná
+                    Case eTypUdrzby.Prediktívna
 
                 End Select
             Else

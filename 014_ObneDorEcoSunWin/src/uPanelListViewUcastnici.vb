@@ -114,7 +114,7 @@ Public Class uPanelListViewUcastnici
             Case 10
                 ShowZoznam(eTypUcastnika.Osoba)
             Case 20
-                ShowZoznam(eTypUcastnika.Uzivatel)
+                ShowZoznam(eTypUcastnika.Užívateľ)
             Case 30
                 ShowListBox()
             Case Else

@@ -78,9 +78,9 @@ Public Class uPanelOrganizaciaTree
         Me._focusedObj = lfocusedObj
         VolajuciPanel = lpanel
         LenUlohy = lLenUlohy
-        Me.AplikaciaWin = lAplikaciaWin
+        Me.oAplikaciaWin = lAplikaciaWin
         HlavnyTreeList = bTreeList1
-        If AplikaciaWin.AplikaciaData.SpolocneAppData.Zenrolia Then LenUlohy = True
+        If oAplikaciaWin.AplikaciaData.SpolocneAppData.Zenrolia Then LenUlohy = True
         AddNodeParent()
     End Sub
 
@@ -94,7 +94,7 @@ Public Class uPanelOrganizaciaTree
     Private Sub AddNodeParent()
         ' A new unit of work is made on every rebuild and _focusedObj is fetched into it, so the
         ' focused object and every node Tag belong to the same session.
-        uow = New UnitOfWorkEcoSun(AplikaciaWin.AplikaciaData)
+        uow = New UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
         _focusedObj = uow.GetObjectByOid(_focusedObj)
         ' Set only on the first build. Later builds keep the record chosen by a double click, the
         ' menu or Refresh, and it is passed to zistiStaryFocusedNodu for each node added.
@@ -183,7 +183,7 @@ Public Class uPanelOrganizaciaTree
             ' With CC or SG, a task or case under an organisation shows only that case's sub-cases
             ' and top-level tasks beneath the organisation. Any other object gets the full
             ' organisation tree.
-            If AplikaciaWin.AplikaciaData.SpolocneAppData.CC Or AplikaciaWin.AplikaciaData.SpolocneAppData.SG Then
+            If oAplikaciaWin.AplikaciaData.SpolocneAppData.CC Or oAplikaciaWin.AplikaciaData.SpolocneAppData.SG Then
                 If TypeOf (_focusedObj) Is tUloha Then
                     Call AddNodeOrganizaciaSchvalovanie(parentForRootNodes, lorganizacia, CType(_focusedObj, tUloha).Pripad)
                 ElseIf TypeOf (_focusedObj) Is tPripad Then
@@ -680,10 +680,10 @@ Public Class uPanelOrganizaciaTree
                 End If
 
                 Select Case item.Typ
-                    Case eTypPripadu.Zakazka
+                    Case eTypPripadu.Zákazka
                         nazovTypuPripadu = My.Resources.Zákazka
                         imageIndex = 16
-                    Case eTypPripadu.Schvalovanie
+                    Case eTypPripadu.Schvaľovanie
                         nazovTypuPripadu = My.Resources.Pro_uPanelOrganizaciaTree_Schvalovanie
                         imageIndex = 15
                     Case eTypPripadu.Servis
@@ -702,7 +702,7 @@ Public Class uPanelOrganizaciaTree
                 zistiStaryFocusedNodu(item, entryNode, ktoBolFocused, bTreeList1)
 
                 ' Related organisations are listed only when Pravnik or Welnedor is set.
-                If AplikaciaWin.AplikaciaData.SpolocneAppData.Pravnik Or AplikaciaWin.AplikaciaData.SpolocneAppData.Welnedor Then
+                If oAplikaciaWin.AplikaciaData.SpolocneAppData.Pravnik Or oAplikaciaWin.AplikaciaData.SpolocneAppData.Welnedor Then
                     AddNodeKlienti(entryNode, CriteriaOperator.Parse("Projekt = ? ", item))
                 End If
                 AddNodeUlohy(entryNode, CriteriaOperator.Parse("Pripad = ? and isnull(NadUloha)", item), True, True)
@@ -817,7 +817,7 @@ Public Class uPanelOrganizaciaTree
                             Dim ufObject As XPObjectObneDor = lobjekt
                             Dim FromSysStructureTree As Boolean = False
                             Dim ppoint As Point = bTreeList1.PointToScreen(HitInfol.MousePoint)
-                            uPanelGridProjektUloha.ZobrazSpravy(FromSysStructureTree, ppoint, CType(ufObject, iSpravy), AplikaciaWin, 0)
+                            uPanelGridProjektUloha.ZobrazSpravy(FromSysStructureTree, ppoint, CType(ufObject, iSpravy), oAplikaciaWin, 0)
                         End If
                     End If
                 Case 6
@@ -897,7 +897,7 @@ Public Class uPanelOrganizaciaTree
                 If TypeOf lobjekt Is tPriloha Then
                     OtvorPrilohu(CType(lobjekt, tPriloha).Oid)
                 Else
-                    CType(MainForm, bMDIMain).SpustEditOknoEditObj(lobjekt, Nothing, AplikaciaWin, Nothing, EditMod.Existujuci, Nothing, Nothing, "", Nothing, Nothing, Nothing)
+                    CType(MainForm, bMDIMain).SpustEditOknoEditObj(lobjekt, Nothing, oAplikaciaWin, Nothing, EditMod.Existujuci, Nothing, Nothing, "", Nothing, Nothing, Nothing)
                 End If
                 ' The tree is rebuilt right after the editor call returns, in a new unit of work.
                 AddNodeParent()

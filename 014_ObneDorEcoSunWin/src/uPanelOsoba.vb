@@ -68,7 +68,7 @@ Public Class uPanelOsoba
         lkpOsoba.InitProperties(EditUnitOfWork)
 
         SpolFun.BindXpoLookup(lkpTelefon, NameOf(tCislo.Cislo), Nothing, "Mobil!", {NameOf(tCislo.Cislo), NameOf(tCislo.Popis)}, ZoznamOsob, 0)
-        lkpTelefon.InitProperties(EditUnitOfWork, eTypCisla.Mobilny)
+        lkpTelefon.InitProperties(EditUnitOfWork, eTypCisla.Mobil)
         SpolFun.BindXpoLookup(lkpMail, NameOf(tCislo.Cislo), Nothing, "Mail!", {NameOf(tCislo.Cislo), NameOf(tCislo.Popis)}, ZoznamOsob, 0)
         lkpMail.InitProperties(EditUnitOfWork, eTypCisla.Mail)
 

@@ -9,14 +9,14 @@ Imports CO = ObneDor.EcoSun.Data
 Public Class uPanelResourceTreePripadKalendar
 
     Public Overrides Sub ZavolajOkno(hi As DevExpress.XtraTreeList.TreeListHitInfo, akeOid As Guid)
-        AplikaciaWin.MainForm.SpustEditOknoEditObj(akeOid, Nothing, AplikaciaWin, Nothing, EditMod.Edit, GetType(CO.tPripad), Nothing)
+        oAplikaciaWin.MainForm.SpustEditOknoEditObj(akeOid, Nothing, oAplikaciaWin, Nothing, EditMod.Edit, GetType(CO.tPripad), Nothing)
         Me.BResourceTree1.RefreshCell(hi.Node, POpisPripadu)
     End Sub
 
     Private Sub SchedulerControl1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SchedulerControl1.KeyDown
         If e.Control And e.Shift Then
             If e.KeyCode = System.Windows.Forms.Keys.P Then
-                Dim form = New PropertyFormSun(AplikaciaWin, SchedulerControl1)
+                Dim form = New PropertyFormSun(oAplikaciaWin, SchedulerControl1)
                 form.Show()
             End If
         End If

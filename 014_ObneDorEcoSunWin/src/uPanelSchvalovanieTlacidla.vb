@@ -65,7 +65,7 @@ Public Class uPanelSchvalovanieTlacidla
             Dim EditUlohaN As tUloha = CType(uowN.GetObjectByKey(GetType(tUloha), EditUloha.Oid), tUloha)
 
 
-            Dim lEditSchvalovanie As New EditSchvalovanie(uowN, oAplikaciaWin, EditUlohaN, ParentPanel, EnumStavSchvalovania.Schvalene)
+            Dim lEditSchvalovanie As New EditSchvalovanie(uowN, oAplikaciaWin, EditUlohaN, ParentPanel, EnumStavSchvalovania.Schválené)
             ' Approving picks no next approver, so the approver, deadline and order fields are
             ' hidden.
             lEditSchvalovanie.LayoutControlItemSchvalovatel.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
@@ -79,7 +79,7 @@ Public Class uPanelSchvalovanieTlacidla
                 ' The user is looked up through Uow so that it belongs to the same session as
                 ' EditUloha.
                 EditUloha.Vykonal = oAplikaciaData.AktualnyUzivatelFromUnit(Uow)
-                EditUloha.SchvalovanieStav = EnumStavSchvalovania.Schvalene
+                EditUloha.SchvalovanieStav = EnumStavSchvalovania.Schválené
 
                 Dim tPopisAktivity As String = String.Empty
                 If DataSpolFun.MaHodnotu(lEditSchvalovanie.BMemoEditText.EditValue) Then
@@ -111,13 +111,13 @@ Public Class uPanelSchvalovanieTlacidla
                 Uow.CommitChanges()
             End If
 
-            Dim editSchvalovanie As New EditSchvalovanie(Uow, oAplikaciaWin, EditUloha, ParentPanel, EnumStavSchvalovania.Posunute)
+            Dim editSchvalovanie As New EditSchvalovanie(Uow, oAplikaciaWin, EditUloha, ParentPanel, EnumStavSchvalovania.Schválené_a_posunuté)
 
             If editSchvalovanie.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 EditUloha.Dokoncene = True
                 EditUloha.Datum = Now
                 EditUloha.Vykonal = oAplikaciaData.AktualnyUzivatelFromUnit(Uow)
-                EditUloha.SchvalovanieStav = EnumStavSchvalovania.Posunute
+                EditUloha.SchvalovanieStav = EnumStavSchvalovania.Schválené_a_posunuté
                 If DataSpolFun.MaHodnotu(editSchvalovanie.BLookUpEditSchvalovatel.EditValue) Then
                     ' This holds the chosen approver's surname in single quotes. It stays empty
                     ' when no approver was chosen, so the message has nothing there.
@@ -153,13 +153,13 @@ Public Class uPanelSchvalovanieTlacidla
                 Uow.CommitChanges()
             End If
 
-            Dim editSchvalovanie As New EditSchvalovanie(Uow, oAplikaciaWin, EditUloha, ParentPanel, EnumStavSchvalovania.VyziadaneSchvalenie)
+            Dim editSchvalovanie As New EditSchvalovanie(Uow, oAplikaciaWin, EditUloha, ParentPanel, EnumStavSchvalovania.Vyžiadané_schválenie)
             If editSchvalovanie.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' Dokoncene is not set here, unlike in the other actions, so the task stays
                 ' unfinished while approval is requested from another user.
                 EditUloha.Datum = Now
                 EditUloha.Vykonal = oAplikaciaData.AktualnyUzivatelFromUnit(Uow)
-                EditUloha.SchvalovanieStav = EnumStavSchvalovania.VyziadaneSchvalenie
+                EditUloha.SchvalovanieStav = EnumStavSchvalovania.Vyžiadané_schválenie
 
 
                 If DataSpolFun.MaHodnotu(editSchvalovanie.BLookUpEditSchvalovatel.EditValue) Then
@@ -192,13 +192,13 @@ Public Class uPanelSchvalovanieTlacidla
             End If
 
 
-            Dim editSchvalovanie As New EditSchvalovanie(Uow, oAplikaciaWin, EditUloha, ParentPanel, EnumStavSchvalovania.Presunute)
+            Dim editSchvalovanie As New EditSchvalovanie(Uow, oAplikaciaWin, EditUloha, ParentPanel, EnumStavSchvalovania.Presunuté)
 
             If editSchvalovanie.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 EditUloha.Dokoncene = True
                 EditUloha.Datum = Now
                 EditUloha.Vykonal = oAplikaciaData.AktualnyUzivatelFromUnit(Uow)
-                EditUloha.SchvalovanieStav = EnumStavSchvalovania.Presunute
+                EditUloha.SchvalovanieStav = EnumStavSchvalovania.Presunuté
 
                 If DataSpolFun.MaHodnotu(editSchvalovanie.BLookUpEditSchvalovatel.EditValue) Then
                     PopisAktivity = String.Concat("'", CType(editSchvalovanie.BLookUpEditSchvalovatel.EditValue, tUzivatel).Priezvisko, "'")
@@ -227,7 +227,7 @@ Public Class uPanelSchvalovanieTlacidla
             End If
 
 
-            Dim lEditSchvalovanie As New EditSchvalovanie(Uow, oAplikaciaWin, EditUloha, ParentPanel, EnumStavSchvalovania.Odmietnute)
+            Dim lEditSchvalovanie As New EditSchvalovanie(Uow, oAplikaciaWin, EditUloha, ParentPanel, EnumStavSchvalovania.Odmietnuté)
 
             lEditSchvalovanie.LayoutControlItemSchvalovatel.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             lEditSchvalovanie.LayoutControlItemTerminDo.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
@@ -240,7 +240,7 @@ Public Class uPanelSchvalovanieTlacidla
                     EditUloha.Dokoncene = True
                     EditUloha.Datum = Now
                     EditUloha.Vykonal = oAplikaciaData.AktualnyUzivatelFromUnit(Uow)
-                    EditUloha.SchvalovanieStav = EnumStavSchvalovania.Odmietnute
+                    EditUloha.SchvalovanieStav = EnumStavSchvalovania.Odmietnuté
 
                     Dim tPopisAktivity As String = String.Empty
                     If DataSpolFun.MaHodnotu(lEditSchvalovanie.BMemoEditText.EditValue) Then

@@ -60,15 +60,15 @@ Public Class uPanelStromKarty
     Public Sub InitPanel(lAplikaciawin As ObneDor.Fw.Win.Aplikaciawin, lAkyTypDat As Type, ByVal lZaznam As IStromKategorii,
                          ByVal lRezim As eRezimPaneluStromKat, lpanelOdkaz As Fw.Win.uPanelGrid, ByVal lOid As Guid)
 
-        AplikaciaWin = lAplikaciawin
-        AplikaciaData = lAplikaciawin.AplikaciaData
+        oAplikaciaWin = lAplikaciawin
+        oAplikaciaData = lAplikaciawin.AplikaciaData
         NieParentForm = False
         Zaznam = lZaznam
 
         Panel = lpanelOdkaz
         lGuid = lOid
         If Zaznam Is Nothing Then
-            Uow = New UnitOfWorkEcoSun(AplikaciaData)
+            Uow = New UnitOfWorkEcoSun(oAplikaciaData)
         Else
             ParentForm.Text = DirectCast(Zaznam, XPObjectObneDor).LogString & " - multikategórie"
             Uow = DirectCast(Zaznam, XPObjectObneDor).Uow
@@ -297,7 +297,7 @@ Public Class uPanelStromKarty
 
     End Sub
     Public Sub InicializujZoznam()
-        Dim wood As Boolean = AplikaciaData.SpolocneAppData.Wood
+        Dim wood As Boolean = oAplikaciaData.SpolocneAppData.Wood
 
         If Not TreeList1.Columns.Any(Function(x) x.FieldName = "Nazov") Then
             Dim Col = New TreeListColumn
@@ -361,14 +361,14 @@ Public Class uPanelStromKarty
         HlavnyTreeList.ParentFieldName = "Rodic!"
         HlavnyTreeList.RootValue = Nothing
         HlavnyTreeList.DataSource = HlavnaKolekcia
-        If DirectCast(AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.OznacovatUzlyVMultikategoriach Then
+        If DirectCast(oAplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.OznacovatUzlyVMultikategoriach Then
             HlavnyTreeList.OptionsBehavior.AllowRecursiveNodeChecking = True
         Else
             HlavnyTreeList.OptionsBehavior.AllowRecursiveNodeChecking = False
         End If
 
         HlavnyTreeList.OptionsView.ShowCaption = False
-        If Not AplikaciaData.SpolocneAppData.Wood Then
+        If Not oAplikaciaData.SpolocneAppData.Wood Then
             HlavnyTreeList.Columns(0).SortMode = DevExpress.XtraGrid.ColumnSortMode.DisplayText
             HlavnyTreeList.Columns(0).SortOrder = SortOrder.Ascending
         Else
@@ -665,7 +665,7 @@ Public Class uPanelStromKarty
         If TreeList1.FocusedNode Is Nothing Then Exit Sub
 
         Dim kategoria As tKategorieStrom = TreeList1.GetDataRecordByNode(TreeList1.FocusedNode)
-        Dim Foma As New EditStromKarty(AplikaciaWin, FindForm(), kategoria)
+        Dim Foma As New EditStromKarty(oAplikaciaWin, FindForm(), kategoria)
         Foma.ShowDialog()
 
     End Sub
@@ -796,7 +796,7 @@ Public Class uPanelStromKarty
     End Function
 
     Private Sub OnExportDoExceluClicked(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemExport.ItemClick
-        Dim myform As New FormExportMultikategorie(AplikaciaWin)
+        Dim myform As New FormExportMultikategorie(oAplikaciaWin)
 
         If myform.ShowDialog() = DialogResult.OK Then
             Cursor = Cursors.WaitCursor
@@ -849,7 +849,7 @@ Public Class uPanelStromKarty
             End If
         End If
         Uow.CommitChanges()
-        If DirectCast(AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.OznacovatVyssieUzlyVMultikategoriach Then
+        If DirectCast(oAplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.OznacovatVyssieUzlyVMultikategoriach Then
             If e.ChangeType = DevExpress.XtraTreeList.NodeChangeTypeEnum.CheckedChanged Then
                 If e.Node.Checked Then
                     UpdateParentNodes(e.Node)

@@ -159,7 +159,7 @@ Public Class uPanelTokenEmailAdresy
         ' A token typed by hand has no value yet; it is bound to the stored e-mail contact with
         ' exactly this address, or stays plain text if none exists.
         If e.IsValid And e.Value Is Nothing Then
-            Dim lprilmail As tKomunikacneCislo = oUnitofwork.FindObject(GetType(tKomunikacneCislo), CriteriaOperator.Parse(String.Format("{0} = ? and {1}.{2} = ?", "Cislo", "TypCisla", "TypID"), e.Description, eTypCisla.Email))
+            Dim lprilmail As tKomunikacneCislo = oUnitofwork.FindObject(GetType(tKomunikacneCislo), CriteriaOperator.Parse(String.Format("{0} = ? and {1}.{2} = ?", "Cislo", "TypCisla", "TypID"), e.Description, eTypCisla.Mail))
 
             If lprilmail IsNot Nothing Then
                 e.Value = lprilmail
@@ -199,7 +199,7 @@ Public Class uPanelTokenEmailAdresy
             ' Sorting and Criteria stay on the organization's collection, so later readers of
             ' KomunikacnyZoznam see only e-mail entries in descending address order.
             lOrganizacia.KomunikacnyZoznam.Sorting = ksort
-            lOrganizacia.KomunikacnyZoznam.Criteria = CriteriaOperator.Parse(String.Format("{0}.{1} = ?", "TypCisla", "TypID"), eTypCisla.Email)
+            lOrganizacia.KomunikacnyZoznam.Criteria = CriteriaOperator.Parse(String.Format("{0}.{1} = ?", "TypCisla", "TypID"), eTypCisla.Mail)
             For Each historyItem As tKomunikacneCislo In lOrganizacia.KomunikacnyZoznam
                 ' Token text is the address; the value is the stored object, which the rest of the
                 ' class checks with TypeOf.
@@ -283,7 +283,7 @@ Public Class EmailTokenHelper
             ' Entries without "@" are ignored; an address without a stored contact becomes a
             ' plain-text token.
             If myString.ToString.Contains("@") Then
-                modelan = oUnitofwork.FindObject(GetType(tKomunikacneCislo), CriteriaOperator.Parse(String.Format("{0} = ? and {1}.{2} = ?", "Cislo", "TypCisla", "TypID"), myString, eTypCisla.Email))
+                modelan = oUnitofwork.FindObject(GetType(tKomunikacneCislo), CriteriaOperator.Parse(String.Format("{0} = ? and {1}.{2} = ?", "Cislo", "TypCisla", "TypID"), myString, eTypCisla.Mail))
 
                 NaplnZoznamzListuHodnotu(TokenEdit, ListTokena, modelan, myString)
 

@@ -94,11 +94,11 @@ Public Class uPanelTokenKC
     ' Setting the item glyphs.
     Private Sub tokenEdit1_CustomDrawTokenGlyph(ByVal sender As Object, ByVal e As TokenEditCustomDrawTokenGlyphEventArgs) Handles TokenEdit1.CustomDrawTokenGlyph
         Dim vDataItemToken As DataItemToken = TryCast(e.Value, DataItemToken)
-        If vDataItemToken.Typ = eTypKontaktInfo.eTypTelephone Then
+        If vDataItemToken.Typ = eTypKontaktInfo.Telefon Then
             e.Cache.Paint.DrawImage(e.Graphics, My.Resources.Telephone, e.GlyphBounds, New Rectangle(Point.Empty, My.Resources.Telephone.Size), True)
-        ElseIf vDataItemToken.Typ = eTypKontaktInfo.eTypEmail Then
+        ElseIf vDataItemToken.Typ = eTypKontaktInfo.Eamil Then
             e.Cache.Paint.DrawImage(e.Graphics, My.Resources.Mail1, e.GlyphBounds, New Rectangle(Point.Empty, My.Resources.Mail1.Size), True)
-        ElseIf vDataItemToken.Typ = eTypKontaktInfo.eTypAdresa Then
+        ElseIf vDataItemToken.Typ = eTypKontaktInfo.Adresa Then
             e.Cache.Paint.DrawImage(e.Graphics, My.Resources.BO_Address, e.GlyphBounds, New Rectangle(Point.Empty, My.Resources.BO_Address.Size), True)
         End If
 

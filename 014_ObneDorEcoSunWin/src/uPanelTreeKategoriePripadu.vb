@@ -17,8 +17,8 @@ Public Class uPanelTreeKategoriePripadu
     End Sub
 
     Public Overloads Sub InitAsParent(ByVal ServerCollection As Fw.Data.XPCollectionSun, ByVal editForm As Type, ByVal lAplikaciaWin As ObneDor.Fw.Win.AplikaciaWin)
-        Me.AplikaciaWin = lAplikaciaWin
-        Me.AplikaciaData = AplikaciaWin.AplikaciaData
+        Me.oAplikaciaWin = lAplikaciaWin
+        Me.oAplikaciaData = oAplikaciaWin.AplikaciaData
         Me.HlavnyTreeList = Me.BTreeList1
         MainCollection = ServerCollection
 
@@ -29,7 +29,7 @@ Public Class uPanelTreeKategoriePripadu
     End Sub
 
     Private Sub InitData()
-        uow = New Data.UnitOfWorkEcoSun(AplikaciaWin.AplikaciaData)
+        uow = New Data.UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
         MainCollection = New Fw.Data.XPCollectionSun(uow, GetType(Data.tKategoriaPripadu))
         If (MainCollection Is Nothing) Then
             Exit Sub
@@ -87,8 +87,8 @@ Public Class uPanelTreeKategoriePripadu
 
     Public Overloads Sub NacitajStlpce()
         ' Until AplikaciaData is set, as InitAsParent does, this does nothing.
-        If AplikaciaData Is Nothing Then Exit Sub
-        ObneDor.Fw.Win.NacitanieStlpcov.SetTreeColumns(Me.BTreeList1, Me.BTreeList1.DataSource, AplikaciaData)
+        If oAplikaciaData Is Nothing Then Exit Sub
+        ObneDor.Fw.Win.NacitanieStlpcov.SetTreeColumns(Me.BTreeList1, Me.BTreeList1.DataSource, oAplikaciaData)
     End Sub
 
 End Class

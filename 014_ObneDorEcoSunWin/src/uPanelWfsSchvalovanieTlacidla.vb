@@ -52,7 +52,7 @@ Public Class uPanelWfsSchvalovanieTlacidla
                 Else
                     layPozdrzat.ContentVisible = False
                 End If
-                If Ukon.Stav = Data.eWfsStav._PozdrzaneSchvalovany Then
+                If Ukon.Stav = Data.eWfsStav.Pozdržané Then
                     btnPozdrzat.Text = My.Resources.Pro_uPanelWfsSchvalovanieTlacidla_ZrusitPozdrzanie
                     btnPozdrzat.ImageOptions.Image = My.Resources.pause
                 End If
@@ -64,10 +64,10 @@ Public Class uPanelWfsSchvalovanieTlacidla
                 laySchvalit.ContentVisible = False
                 layPozdrzat.ContentVisible = False
                 btnZamietnut.Enabled = False
-                If Ukon.Reakcia = Data.eWfsReakcia._Schvalene Then
+                If Ukon.Reakcia = Data.eWfsReakcia.Schválil Then
                     btnZamietnut.Text = My.Resources.Pro_uPanelGridSchvalovanie_Schvalene
                     btnZamietnut.ImageOptions.Image = My.Resources.Action_Grant
-                ElseIf Ukon.Reakcia = Data.eWfsReakcia._ZamietnutNavratNaOpravu Then
+                ElseIf Ukon.Reakcia = Data.eWfsReakcia.Zamietol Then
                     btnZamietnut.Text = My.Resources.Pro_uPanelWfsSchvalovanieTlacidla_Zamietnute
                 End If
             End If
@@ -75,15 +75,15 @@ Public Class uPanelWfsSchvalovanieTlacidla
     End Sub
 
     Private Sub BSimpleButtonSchvalit_Click(sender As Object, e As EventArgs) Handles BSimpleButtonSchvalit.Click
-        ValidaciaCommit(Data.eWfsReakcia._Schvalene)
+        ValidaciaCommit(Data.eWfsReakcia.Schválil)
     End Sub
 
     Private Sub btnZamietnut_Click(sender As Object, e As EventArgs) Handles btnZamietnut.Click
-        ValidaciaCommit(Data.eWfsReakcia._ZamietnutNavratNaOpravu)
+        ValidaciaCommit(Data.eWfsReakcia.Zamietol)
     End Sub
 
     Private Sub btnPozdrzat_Click(sender As Object, e As EventArgs) Handles btnPozdrzat.Click
-        ValidaciaCommit(Data.eWfsReakcia._NavratKeOpraveOdlozene)
+        ValidaciaCommit(Data.eWfsReakcia.Pozdržal)
     End Sub
     Private Function ValidaciaCommit(ByVal reakcia As Data.eWfsReakcia) As Boolean
         Dim oUowGrid As Fw.Data.UnitOfWorkSun = ParentPanel.Uow
@@ -91,9 +91,9 @@ Public Class uPanelWfsSchvalovanieTlacidla
 
         ' Pressing hold on a step already on hold lifts the hold: reaction and state go back to
         ' new instead of storing the hold reaction.
-        If (Ukon.Stav = Data.eWfsStav._PozdrzaneSchvalovany) And (reakcia = Data.eWfsReakcia._NavratKeOpraveOdlozene) Then
-            Ukon.Reakcia = Data.eWfsReakcia._NoveNezadane
-            Ukon.Stav = Data.eWfsStav._NoveNezahajene
+        If (Ukon.Stav = Data.eWfsStav.Pozdržané) And (reakcia = Data.eWfsReakcia.Pozdržal) Then
+            Ukon.Reakcia = Data.eWfsReakcia.Nereagoval
+            Ukon.Stav = Data.eWfsStav.Nezahájené
         Else
             Ukon.Reakcia = reakcia
         End If

@@ -81,7 +81,7 @@ Public Class uPanelXMLTree
     Public Sub InitPanel(lxmlFIle As String, lCoChcem As String, lAplikaciaWin As ObneDor.Fw.Win.AplikaciaWin)
         xmlFIle = lxmlFIle
         CoChcem = lCoChcem
-        Me.AplikaciaWin = lAplikaciaWin
+        Me.oAplikaciaWin = lAplikaciaWin
         HlavnyTreeList = bTreeList1
         NaplnTree()
         bTreeList1.ExpandAll()
@@ -254,13 +254,13 @@ Public Class uPanelXMLTree
             End If
 
         End If
-        If AplikaciaData.NastaveniaFw.Uzivatel.GridOdlisitFarby Then e.Appearance.ForeColor = SpolFun.UpravKontrast(e.Appearance.ForeColor, e.Appearance.BackColor, 0)
+        If oAplikaciaData.NastaveniaFw.Uzivatel.GridOdlisitFarby Then e.Appearance.ForeColor = SpolFun.UpravKontrast(e.Appearance.ForeColor, e.Appearance.BackColor, 0)
     End Sub
 
     Private Sub TileView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles bTreeList1.KeyDown
         ' Ctrl+Shift+P opens the property form for this tree list.
         If e.Control And e.Shift And e.KeyCode = Keys.P Then
-            Dim oPropertyFormSun As ObneDor.Fw.Win.PropertyFormSun = New ObneDor.Fw.Win.PropertyFormSun(AplikaciaWin, bTreeList1)
+            Dim oPropertyFormSun As ObneDor.Fw.Win.PropertyFormSun = New ObneDor.Fw.Win.PropertyFormSun(oAplikaciaWin, bTreeList1)
             oPropertyFormSun.Show()
         Else
         End If

@@ -106,7 +106,7 @@ Partial Public Class uPanelGridOrganizacia
     Private Sub BarButtonItemMapaZobrazit_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemMapaZobrazit.ItemClick
 
         ' Both branches run the same selection and differ only in which map form displays it.
-        If Konstanty.MapyOSMConst Then
+        If EcoSun.Data.Konstanty.MapyOSMConst Then
             Dim organSelected As tOrganizacia = GridView.GetRow(GridView.FocusedRowHandle)
             ' Organisations the current user has marked are found by the text "<Id>;" in OznacVx.
             ' For example, user Id 12 searches for "12;".

@@ -10,7 +10,7 @@ Partial Public Class uPanelGridPoruchyUTZ
     ''' Fault panels use their own bar colour.
     ''' </summary>
     Public Overrides Sub SetBarBackgroundColor()
-        BarBackgroundColor = Data.Konstanty.BackColorPorucha
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPorucha
     End Sub
     Public Overrides Sub NastavViditelnostZalozky(ByVal koho As String)
         ' Always the faults tab, regardless of koho.

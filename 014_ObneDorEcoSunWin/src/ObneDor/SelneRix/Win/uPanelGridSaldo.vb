@@ -112,8 +112,8 @@ Namespace Global.ObneDor.EcoSun.Win
                 Me.RepositoryItemCheckEditPV.Caption = Me.SaldoHelper.DokladPol.TypPlatby.ToString()
                 If Me.ADE.SpolocneAppData.Moduly.Pu Then Me.BarEditItemNekontrolovatSumu.Visibility = DevExpress.XtraBars.BarItemVisibility.Always
 
-                If Me.SaldoHelper.DokladPol.TypPlatby = eTypPlatbySaldo.Pohladavka Then
-                    Me.VyberTypNorritec.UplatniCriteria(eTypNorritec.Pohladavka)
+                If Me.SaldoHelper.DokladPol.TypPlatby = eTypPlatbySaldo.Príjem Then
+                    Me.VyberTypNorritec.UplatniCriteria(eTypNorritec.Pohľadávky)
                 Else
                     ' Every payment type other than Pohladavka gets the value -1.
                     Me.VyberTypNorritec.UplatniCriteria(CType(-1, eTypNorritec))

@@ -34,10 +34,10 @@ Public Class uPanelGridSms
         Select Case pFilter
             Case eFilterTyp.Prijate
                 BarCheckItemPrijateSMS.Checked = True
-                oFilter = CriteriaOperator.Parse(String.Format("{0} = ?", "Typ"), tSMS.eTyp.Prijate)
+                oFilter = CriteriaOperator.Parse(String.Format("{0} = ?", "Typ"), tSMS.eTyp.Prijaté)
             Case eFilterTyp.Odoslane
                 BarCheckItemOdoslaneSMS.Checked = True
-                oFilter = CriteriaOperator.Parse(String.Format("{0} = ?", "Typ"), tSMS.eTyp.Odoslane)
+                oFilter = CriteriaOperator.Parse(String.Format("{0} = ?", "Typ"), tSMS.eTyp.Odoslané)
             ' Leaves the filter Nothing, which removes any earlier fixed filter.
             Case eFilterTyp.Vsetky
                 BarCheckItemVsetkySMS.Checked = True

@@ -44,7 +44,7 @@ Class uPanelTreePripad
         PripravObrazky()
         bTreeList1.StateImageList = ImageList1
         VolajuciPanel = lpanel
-        Me.AplikaciaWin = lAplikaciaWin
+        Me.oAplikaciaWin = lAplikaciaWin
 
 
         If Not lfocusedObj Is Nothing Then
@@ -181,7 +181,7 @@ Class uPanelTreePripad
                 Info.Vystraha({String.Format(My.Resources.Pro_uPanelTreePripad_PozorZistenaRekurziaNaPripade0, data.CisloPopis)})
             Else
                 Select Case data.Typ
-                    Case eTypPripadu.Zakazka
+                    Case eTypPripadu.Zákazka
                         textPripady = My.Resources.Zákazka
                         imageIndex = 4
 
@@ -342,7 +342,7 @@ Class uPanelTreePripad
         FocusedObj = DajPripad(hi.Node)
 
         Dim novypripad As tPripad = Nothing
-        Dim FP As New FormParam(AplikaciaWin.AplikaciaData.ROT.Aplikacia, "")
+        Dim FP As New FormParam(oAplikaciaWin.AplikaciaData.ROT.Aplikacia, "")
 
         If podprojekt Then
             ' The parent passed in PomGuid is ktoBolFocused, which may differ from the node just
@@ -350,7 +350,7 @@ Class uPanelTreePripad
             FP.PomGuid = CType(ktoBolFocused, tPripad).Oid
         End If
 
-        Dim frm As New FormVyberNovehoPripadu(Nothing, AplikaciaWin.AplikaciaData)
+        Dim frm As New FormVyberNovehoPripadu(Nothing, oAplikaciaWin.AplikaciaData)
 
         Dim VysledokDlg As DialogResult
 
@@ -360,9 +360,9 @@ Class uPanelTreePripad
             ' PomParam carries the chosen case type as its integer value in text.
             FP.PomParam = CInt(frm.TypPripadu).ToString()
 
-            AplikaciaWin.MainForm.SpustEditOknoEditObj(Nothing, Nothing, AplikaciaWin,
+            oAplikaciaWin.MainForm.SpustEditOknoEditObj(Nothing, Nothing, oAplikaciaWin,
                                           Nothing, EditMod.NewStart, GetType(tPripad),
-                                          novypripad, "", FP, SpolFunES.DajPripadEditFormType(frm.TypPripadu, AplikaciaWin.AplikaciaData),
+                                          novypripad, "", FP, SpolFunES.DajPripadEditFormType(frm.TypPripadu, oAplikaciaWin.AplikaciaData),
                                           Nothing, True)
 
             ' novypripad stays Nothing unless the edit call sets it, for example when no case is
@@ -391,9 +391,9 @@ Class uPanelTreePripad
         ktoBolFocused = DajPripad(hi.Node)
 
         If Not ktoBolFocused Is Nothing Then
-            AplikaciaWin.MainForm.SpustEditOknoEditObj(ktoBolFocused, Nothing, AplikaciaWin,
+            oAplikaciaWin.MainForm.SpustEditOknoEditObj(ktoBolFocused, Nothing, oAplikaciaWin,
                                                      Nothing, EditMod.EditStart, Nothing,
-                                                     Nothing, "", Nothing, SpolFunES.DajPripadEditFormType(CType(ktoBolFocused, tPripad).Typ, AplikaciaWin.AplikaciaData),
+                                                     Nothing, "", Nothing, SpolFunES.DajPripadEditFormType(CType(ktoBolFocused, tPripad).Typ, oAplikaciaWin.AplikaciaData),
                                                      Nothing, True)
         End If
     End Sub

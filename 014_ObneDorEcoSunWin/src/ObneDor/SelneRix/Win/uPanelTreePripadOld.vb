@@ -22,8 +22,8 @@ Public Class uPanelTreePripadOld
     ''' Order matters: NacitajStlpce reads BTreeList1.DataSource, so InitData must run first.
     ''' </summary>
     Public Sub InitAsParent(ByVal ServerCollection As XPCollectionSun, ByVal editForm As System.Type, ByVal lAplikaciaWin As AplikaciaWin)
-        Me.AplikaciaWin = lAplikaciaWin
-        AplikaciaData = AplikaciaWin.AplikaciaData
+        Me.oAplikaciaWin = lAplikaciaWin
+        oAplikaciaData = oAplikaciaWin.AplikaciaData
         HlavnyTreeList = BTreeList1
         MainCollection = ServerCollection
         InitData()
@@ -78,8 +78,8 @@ Public Class uPanelTreePripadOld
     End Sub
 
     Public Overloads Sub NacitajStlpce()
-        If AplikaciaData IsNot Nothing Then
-            NacitanieStlpcov.SetTreeColumns(BTreeList1, BTreeList1.DataSource, AplikaciaData)
+        If oAplikaciaData IsNot Nothing Then
+            NacitanieStlpcov.SetTreeColumns(BTreeList1, BTreeList1.DataSource, oAplikaciaData)
         End If
     End Sub
 
