@@ -29,7 +29,7 @@ Public Class uPanelControlsVK
 
         If lVitazVK IsNot Nothing Then
             ' Ak je personalna agentura, suvisiace su fyzicke osoby, ak nie, su to organizacie
-            If oAplikaciaData.SpolocneAppData.PersonalnaAgentura Then
+            If oApplikaciaWin.AplikaciaData.SpolocneAppData.PersonalnaAgentura Then
                 BTextEditVitazVK.EditValue = lVitazVK.KontaktOsoba.CeleMeno
             Else
                 ' A winner without an organization shows an empty field, because ?. yields

@@ -448,7 +448,7 @@ Public Class uPanelDokladDiagram
         ' The checked combo's EditValue is a comma-separated list of the checked descriptions. For
         ' example, "Sklady, Úhrady" splits and trims to {"Sklady", "Úhrady"}.
         Dim oVyber As String = BarEditItemZobrazenie.EditValue?.ToString
-        Dim oKluc As String = pEnum.GetDescription
+        Dim oKluc As String = EnumHelper.GetDescription(pEnum)
 
         If oVyber.IsEmpty OrElse oKluc.IsEmpty Then Return False
 
@@ -514,7 +514,7 @@ Public Class uPanelDokladDiagram
         ' Each enum value's Description is both the shown text and the key VratZobrazenieHodnota
         ' looks for. Values without a description are left out.
         For Each oPrvok As [Enum] In [Enum].GetValues(TypObjektuEnum)
-            oZobrazenie = oPrvok.GetDescription
+            oZobrazenie = EnumHelper.GetDescription(oPrvok)
 
             If oZobrazenie.IsEmpty Then
                 Continue For
@@ -525,7 +525,7 @@ Public Class uPanelDokladDiagram
 
 
         '--> Set on start
-        BarEditItemZobrazenie.EditValue = String.Join(", ", (From oZobrazenie1 As CheckedListBoxItem In RepositoryItemCheckedComboBoxEditZobrazenie.Items Select oZobrazenie1.Value.ToString))
+        BarEditItemZobrazenie.EditValue = String.Join(", ", (From oZobrazenie1 As CheckedListBoxItem In RepositoryItemCheckedComboBoxEditZobrazenie.Items Select Text = oZobrazenie1.Value.ToString))
     End Sub
 #End Region
 

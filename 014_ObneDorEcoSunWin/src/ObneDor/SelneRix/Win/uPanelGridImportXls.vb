@@ -132,13 +132,13 @@ Public Class UPanelGridImportXls
                                 returnEdittImportXls.XlsSubor = lImport.XlsSubor
                                 returnEdittImportXls.XmlDefinicia = lImport.XmlDefinicia
                                 Select Case lImport.Typ
-                                    Case TypExcelImportu.Organizacie
+                                    Case TypExcelImportu.XlsImportOrganizacie
                                         returnEdittImportXls.TypNazov = "Organizácie import"
-                                    Case TypExcelImportu.HospodarskeStrediska
+                                    Case TypExcelImportu.XlsImportHS
                                         returnEdittImportXls.TypNazov = "HS import"
-                                    Case TypExcelImportu.UctovnyDennik
+                                    Case TypExcelImportu.XlsImportPuUctovnyDennik
                                         returnEdittImportXls.TypNazov = "Účtovný denník import"
-                                    Case TypExcelImportu.UctovnyRozvrch
+                                    Case TypExcelImportu.XlsImportPuUctovnyRozvrh
                                         returnEdittImportXls.TypNazov = "Účtovný rozvrh import"
                                     Case Else
                                         returnEdittImportXls.TypNazov = "Definícia import"
@@ -416,14 +416,14 @@ Public Class UPanelGridImportXls
 
     Private Sub BarButtonItemBWsoft_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemBWsoft.ItemClick
         ' Each preset is committed on its own, so a failure midway keeps the ones already created.
-        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_BWsoftOrganizacie1, TypExcelImportu.Organizacie, eAplikaciaTyp.PohodaSql, "ORGANIZACIE", False, "ImportXLS_BWsoft.XML")
-        ImportBWsoft("BWsoft HS", TypExcelImportu.HospodarskeStrediska, eAplikaciaTyp.PohodaSql, "HospodarskeStredisko", False, "ImportXLS_BWsoft.XML")
-        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_BWsoftMajetokOdpisovany, TypExcelImportu.MAJETOKODPISOVANY, eAplikaciaTyp.Majetok, "PUMAJETOKODPISOVANY", False, "ImportXLS_BWsoft.XML")
-        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_BWsoftMajetokOdpisovanyPohyby, TypExcelImportu.MAJETOKODPISOVANYPOHYBY, eAplikaciaTyp.Majetok, "PUMAJETOKODPISOVANYPOHYBY", False, "ImportXLS_BWsoft.XML")
-        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_BWsoftUctovnyDennik, TypExcelImportu.UctovnyDennik, eAplikaciaTyp.Majetok, "PUUCTOVNYDENNIK", False, "ImportXLS_BWsoft.XML")
-        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_BWsoftUctovnyRozvrh, TypExcelImportu.UctovnyRozvrch, eAplikaciaTyp.Majetok, "PUUCTOVNYROZVRH", False, "ImportXLS_BWsoft.XML")
+        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_BWsoftOrganizacie1, TypExcelImportu.XlsImportOrganizacie, eAplikaciaTyp.PohodaSql, "ORGANIZACIE", False, "ImportXLS_BWsoft.XML")
+        ImportBWsoft("BWsoft HS", TypExcelImportu.XlsImportHS, eAplikaciaTyp.PohodaSql, "HospodarskeStredisko", False, "ImportXLS_BWsoft.XML")
+        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_BWsoftMajetokOdpisovany, TypExcelImportu.XlsImportPuMajetokOdpisovany, eAplikaciaTyp.Majetok, "PUMAJETOKODPISOVANY", False, "ImportXLS_BWsoft.XML")
+        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_BWsoftMajetokOdpisovanyPohyby, TypExcelImportu.XlsImportPuMajetokOdpisovanyPohyby, eAplikaciaTyp.Majetok, "PUMAJETOKODPISOVANYPOHYBY", False, "ImportXLS_BWsoft.XML")
+        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_BWsoftUctovnyDennik, TypExcelImportu.XlsImportPuUctovnyDennik, eAplikaciaTyp.Majetok, "PUUCTOVNYDENNIK", False, "ImportXLS_BWsoft.XML")
+        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_BWsoftUctovnyRozvrh, TypExcelImportu.XlsImportPuUctovnyRozvrh, eAplikaciaTyp.Majetok, "PUUCTOVNYROZVRH", False, "ImportXLS_BWsoft.XML")
 
-        ImportBWsoft("BWsoft Saldo dokladov", TypExcelImportu.SALDODOKLADOV, eAplikaciaTyp.Majetok, "SALDODOKLADOV", False, "ImportXLS_BWsoft.XML")
+        ImportBWsoft("BWsoft Saldo dokladov", TypExcelImportu.XlsImportSaldoDokladov, eAplikaciaTyp.Majetok, "SALDODOKLADOV", False, "ImportXLS_BWsoft.XML")
         Info.Vystraha(
 My.Resources.Pro_UPanelGridImportXls_BWsoftSkKoniecImportu, My.Resources.Pro_UPanelGridImportXls_VKazdejDefiniciiJePotrebneDoplnitCestuANazovXLS)
         Return
@@ -452,25 +452,25 @@ My.Resources.Pro_UPanelGridImportXls_BWsoftSkKoniecImportu, My.Resources.Pro_UPa
             ' Replaces the branch name with the wrapped XML branch taken from the template.
             tImportXLSVysledok.XmlDefinicia = NacitajTypXML_BWsoft(lUow, lDefinicia, lsuborXLS)
             Select Case lTyp
-                Case TypExcelImportu.Organizacie
+                Case TypExcelImportu.XlsImportOrganizacie
                     tImportXLSVysledok.TypNazov = "Organizácie import"
-                Case TypExcelImportu.Prevadzky
+                Case TypExcelImportu.XlsImportPrevadzky
                     tImportXLSVysledok.TypNazov = "Prevádzky import"
-                Case TypExcelImportu.HospodarskeStrediska
+                Case TypExcelImportu.XlsImportHS
                     tImportXLSVysledok.TypNazov = "HS import"
-                Case TypExcelImportu.Sklady
+                Case TypExcelImportu.XlsImportSklady
                     tImportXLSVysledok.TypNazov = "Sklady import"
-                Case TypExcelImportu.Materialy
+                Case TypExcelImportu.XlsImportKartySkladove
                     tImportXLSVysledok.TypNazov = "Skladove karty import"
-                Case TypExcelImportu.MAJETOKODPISOVANY
+                Case TypExcelImportu.XlsImportPuMajetokOdpisovany
                     tImportXLSVysledok.TypNazov = "Majetok odpisovaný import"
-                Case TypExcelImportu.MAJETOKODPISOVANYPOHYBY
+                Case TypExcelImportu.XlsImportPuMajetokOdpisovanyPohyby
                     tImportXLSVysledok.TypNazov = "Majetok odpisovaný import pohyby"
-                Case TypExcelImportu.UctovnyDennik
+                Case TypExcelImportu.XlsImportPuUctovnyDennik
                     tImportXLSVysledok.TypNazov = "Účtovný denník import"
-                Case TypExcelImportu.UctovnyRozvrch
+                Case TypExcelImportu.XlsImportPuUctovnyRozvrh
                     tImportXLSVysledok.TypNazov = "Účtovný rozvrh import"
-                Case TypExcelImportu.SALDODOKLADOV
+                Case TypExcelImportu.XlsImportSaldoDokladov
                     tImportXLSVysledok.TypNazov = "Saldo dokladov import"
                 Case Else
                     tImportXLSVysledok.TypNazov = "Definícia import"
@@ -570,17 +570,17 @@ My.Resources.Pro_UPanelGridImportXls_BWsoftSkKoniecImportu, My.Resources.Pro_UPa
 
 #End Region
     Private Sub BarButtonItemJRsoft_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemJRsoft.ItemClick
-        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_JRsoftUctovnyRozvrh, TypExcelImportu.UctovnyRozvrch, eAplikaciaTyp.Majetok, "PUUCTOVNYROZVRH", False, "ImportXLS_JRsoft.XML")
-        ImportBWsoft("JRsoft HS", TypExcelImportu.HospodarskeStrediska, eAplikaciaTyp.PohodaSql, "HospodarskeStredisko", False, "ImportXLS_JRsoft.XML")
-        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_JRsoftUctovnyDennik, TypExcelImportu.UctovnyDennik, eAplikaciaTyp.Majetok, "PUUCTOVNYDENNIK", False, "ImportXLS_JRsoft.XML")
-        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_JRsoftMajetokOdpisovany, TypExcelImportu.MAJETOKODPISOVANY, eAplikaciaTyp.Majetok, "PUMAJETOKODPISOVANY", False, "ImportXLS_JRsoft.XML")
-        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_JRsoftMajetokOdpisovanyPohyby, TypExcelImportu.MAJETOKODPISOVANYPOHYBY, eAplikaciaTyp.Majetok, "PUMAJETOKODPISOVANYPOHYBY", False, "ImportXLS_JRsoft.XML")
-        ImportBWsoft("JRsoft Saldo dokladov", TypExcelImportu.SALDODOKLADOV, eAplikaciaTyp.Majetok, "SALDODOKLADOV", False, "ImportXLS_JRsoft.XML")
-        ImportBWsoft("JRsoft Sklady", TypExcelImportu.Sklady, eAplikaciaTyp.PohodaSql, "SKLADY", False, "ImportXLS_JRsoft.XML")
-        ImportBWsoft("JRsoft Tovarove skupiny", TypExcelImportu.TovaroveSkupiny, eAplikaciaTyp.PohodaSql, "TOVAROVESKUPINY", False, "ImportXLS_JRsoft.XML")
-        ImportBWsoft("JRsoft Skladove karty", TypExcelImportu.Materialy, eAplikaciaTyp.PohodaSql, "SKLADOVEKARTY", False, "ImportXLS_JRsoft.XML")
-        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_JRsoftOrganizacie, TypExcelImportu.Organizacie, eAplikaciaTyp.PohodaSql, "ORGANIZACIE", False, "ImportXLS_JRsoft.XML")
-        ImportBWsoft("JRsoft Prevadzky", TypExcelImportu.Prevadzky, eAplikaciaTyp.PohodaSql, "PREVADZKY", False, "ImportXLS_JRsoft.XML")
+        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_JRsoftUctovnyRozvrh, TypExcelImportu.XlsImportPuUctovnyRozvrh, eAplikaciaTyp.Majetok, "PUUCTOVNYROZVRH", False, "ImportXLS_JRsoft.XML")
+        ImportBWsoft("JRsoft HS", TypExcelImportu.XlsImportHS, eAplikaciaTyp.PohodaSql, "HospodarskeStredisko", False, "ImportXLS_JRsoft.XML")
+        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_JRsoftUctovnyDennik, TypExcelImportu.XlsImportPuUctovnyDennik, eAplikaciaTyp.Majetok, "PUUCTOVNYDENNIK", False, "ImportXLS_JRsoft.XML")
+        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_JRsoftMajetokOdpisovany, TypExcelImportu.XlsImportPuMajetokOdpisovany, eAplikaciaTyp.Majetok, "PUMAJETOKODPISOVANY", False, "ImportXLS_JRsoft.XML")
+        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_JRsoftMajetokOdpisovanyPohyby, TypExcelImportu.XlsImportPuMajetokOdpisovanyPohyby, eAplikaciaTyp.Majetok, "PUMAJETOKODPISOVANYPOHYBY", False, "ImportXLS_JRsoft.XML")
+        ImportBWsoft("JRsoft Saldo dokladov", TypExcelImportu.XlsImportSaldoDokladov, eAplikaciaTyp.Majetok, "SALDODOKLADOV", False, "ImportXLS_JRsoft.XML")
+        ImportBWsoft("JRsoft Sklady", TypExcelImportu.XlsImportSklady, eAplikaciaTyp.PohodaSql, "SKLADY", False, "ImportXLS_JRsoft.XML")
+        ImportBWsoft("JRsoft Tovarove skupiny", TypExcelImportu.XlsImportTovaroveSkupiny, eAplikaciaTyp.PohodaSql, "TOVAROVESKUPINY", False, "ImportXLS_JRsoft.XML")
+        ImportBWsoft("JRsoft Skladove karty", TypExcelImportu.XlsImportKartySkladove, eAplikaciaTyp.PohodaSql, "SKLADOVEKARTY", False, "ImportXLS_JRsoft.XML")
+        ImportBWsoft(My.Resources.Pro_UPanelGridImportXls_JRsoftOrganizacie, TypExcelImportu.XlsImportOrganizacie, eAplikaciaTyp.PohodaSql, "ORGANIZACIE", False, "ImportXLS_JRsoft.XML")
+        ImportBWsoft("JRsoft Prevadzky", TypExcelImportu.XlsImportPrevadzky, eAplikaciaTyp.PohodaSql, "PREVADZKY", False, "ImportXLS_JRsoft.XML")
 
 
         Info.Vystraha(

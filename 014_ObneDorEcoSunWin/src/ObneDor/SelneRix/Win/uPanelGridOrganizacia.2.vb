@@ -287,7 +287,7 @@ Partial Public Class uPanelGridOrganizacia
         If zakladne = True Then
             text = My.Resources.Pro_uPanelGridOrganizacia_Zakladnych
         End If
-        Win.AplikaciaWin.AktualizujProgress(String.Format(My.Resources.Pro_uPanelGridOrganizacia_Nacitanie0UdajovZFinstat, text), String.Empty, oznacene.ToString, -1, True, False)
+        Fw.Win.AplikaciaWin.AktualizujProgress(String.Format(My.Resources.Pro_uPanelGridOrganizacia_Nacitanie0UdajovZFinstat, text), String.Empty, oznacene.ToString, -1, True, False)
 
         If finst.Init = False Then
             Fw.Win.Info.Zakaz(My.Resources.Pro_uPanelGridOrganizacia_NepodariloSaInicializovatPristupNaFinstat)
@@ -310,7 +310,7 @@ Partial Public Class uPanelGridOrganizacia
             If objOrganizacia.ICO.IsEmpty Then Continue For
 
             iProgressMax = iProgressMax + 1
-            Win.AplikaciaWin.AktualizujProgress(String.Format(My.Resources.Pro_uPanelGridOrganizacia_Organizacia01, iProgressMax, oznacene), String.Empty, String.Empty, iProgressMax, True, False)
+            Fw.Win.AplikaciaWin.AktualizujProgress(String.Format(My.Resources.Pro_uPanelGridOrganizacia_Organizacia01, iProgressMax, oznacene), String.Empty, String.Empty, iProgressMax, True, False)
 
             ' The objects come from the panel's Uow, so committing that Uow saves them. Each
             ' organization is committed on its own, and those already processed stay saved after a
@@ -331,7 +331,7 @@ Partial Public Class uPanelGridOrganizacia
             End If
         Next
 
-        Win.AplikaciaWin.AktualizujProgress(String.Empty, String.Empty, String.Empty, -3, False, False)
+        Fw.Win.AplikaciaWin.AktualizujProgress(String.Empty, String.Empty, String.Empty, -3, False, False)
         Me.RefreshGrid()
 
     End Sub
@@ -391,7 +391,7 @@ Partial Public Class uPanelGridOrganizacia
 
             ' This overwrites any existing file. UTF-8 keeps the diacritics in the log readable.
             Using logWriter As New StreamWriter(logFilePath, False, Encoding.UTF8)
-                Win.AplikaciaWin.AktualizujProgress(My.Resources.Pro_uPanelGridOrganizacia_Nacitanie0UdajovZoSlovenskoDigital, String.Empty, pocet.ToString, -1, True, False)
+                Fw.Win.AplikaciaWin.AktualizujProgress(My.Resources.Pro_uPanelGridOrganizacia_Nacitanie0UdajovZoSlovenskoDigital, String.Empty, pocet.ToString, -1, True, False)
                 sd.AktualizujDavku(zoznamOrganizacii, logWriter, Function(poradie As Integer) ZobrazitPriebehDavky(poradie, pocet), dojadresy)
             End Using
 
@@ -403,7 +403,7 @@ Partial Public Class uPanelGridOrganizacia
             ' This runs on success, failure and cancel alike, so the flag and the progress display
             ' are always reset.
             PomocneFunkcie.ProgressCancelled = False
-            Win.AplikaciaWin.AktualizujProgress(String.Empty, String.Empty, String.Empty, -3, False, False)
+            Fw.Win.AplikaciaWin.AktualizujProgress(String.Empty, String.Empty, String.Empty, -3, False, False)
         End Try
 
         ' This sits outside the Try, so a log written before an exception is still shown; the
