@@ -5,7 +5,7 @@ Imports DevExpress.Xpo
 Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Base
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class uPanelGridDochadzka
     Inherits ObneDor.Fw.Win.uPanelGrid
 

@@ -15,7 +15,7 @@ Imports ObneDor.SelneRix.Win.Output
 Imports System.Linq
 Imports DevExpress.XtraBars
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 ''' <summary>
 ''' Grid panel of spreadsheet import definitions. It adds file export and import, mail, XML editing,
 ''' running the import and the BWsoft and JRsoft presets.

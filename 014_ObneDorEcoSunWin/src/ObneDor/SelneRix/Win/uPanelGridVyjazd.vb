@@ -9,7 +9,7 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class uPanelGridVyjazd
     Inherits uPanelGrid
 

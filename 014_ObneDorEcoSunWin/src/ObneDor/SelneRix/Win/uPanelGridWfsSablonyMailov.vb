@@ -3,7 +3,7 @@ Imports DevExpress.XtraBars
 Imports ObneDor.Fw.Win
 Imports ObneDor.EcoSun.Win.My
 Imports ObneDor.SelneRix.Data
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class uPanelGridWfsSablonyMailov
 
 	Public Sub New()

@@ -9,7 +9,7 @@ Imports DevExpress.XtraBars
 Imports ObneDor.Fw.Win
 Imports DevExpress.XtraTreeList.Columns
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Class uPanelTreePripad
     Inherits ObneDor.Fw.Win.uPanelFreeTree
 
