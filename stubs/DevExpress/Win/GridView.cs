@@ -158,7 +158,7 @@ namespace DevExpress.XtraGrid.Views.Grid
     }
     public partial class IndicatorObjectInfoArgs : Utils.Drawing.StyleObjectInfoArgs { public string DisplayText { get; set; } public int ImageIndex { get; set; } = -1; public bool IsRowIndicator { get; set; } = true; }
     public delegate void RowIndicatorCustomDrawEventHandler(object sender, RowIndicatorCustomDrawEventArgs e);
-    public partial class FooterCellCustomDrawEventArgs : EventArgs { public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public GridColumn Column { get; set; } public bool Handled { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public Utils.Drawing.ObjectInfoArgs Info { get; set; } public void DefaultDraw() { } }
+    public partial class FooterCellCustomDrawEventArgs : EventArgs { public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public GridColumn Column { get; set; } public bool Handled { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public DevExpress.XtraGrid.Views.Grid.ViewInfo.FooterCellInfoArgs Info { get; set; } public void DefaultDraw() { } }
     public delegate void FooterCellCustomDrawEventHandler(object sender, FooterCellCustomDrawEventArgs e);
     public partial class CustomDrawEventArgs : EventArgs { public GraphicsCache Cache { get; set; } public Graphics Graphics => Cache?.Graphics; public Rectangle Bounds { get; set; } public bool Handled { get; set; } public AppearanceObject Appearance { get; } = new AppearanceObject(); public void DefaultDraw() { } }
     public delegate void CustomDrawEventHandler(object sender, CustomDrawEventArgs e);
@@ -222,7 +222,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public event CustomDrawEventHandler CustomDrawEmptyForeground;
         public event EventHandler<Base.CustomDrawObjectEventArgs> CustomDrawFilterPanel;
         public event ColumnHeaderCustomDrawEventHandler CustomDrawColumnHeader;
-        public event CustomDrawEventHandler CustomDrawGroupRow;
+        public event DevExpress.XtraGrid.Views.Base.RowObjectCustomDrawEventHandler CustomDrawGroupRow;
         public event RowClickEventHandler RowClick;
         public event RowCellClickEventHandler RowCellClick;
         public event PopupMenuShowingEventHandler PopupMenuShowing;
