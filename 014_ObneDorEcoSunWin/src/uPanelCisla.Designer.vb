@@ -69,7 +69,7 @@ Partial Class uPanelCisla
         Me.lkpTelefon.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph, "", -1, True, True, True, EditorButtonImageOptions1, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject1, SerializableAppearanceObject2, SerializableAppearanceObject3, SerializableAppearanceObject4, "", Nothing, Nothing, DevExpress.Utils.ToolTipAnchor.[Default])})
         Me.lkpTelefon.Properties.NullText = ""
         Me.lkpTelefon.Properties.SearchMode = DevExpress.XtraEditors.Controls.SearchMode.AutoComplete
-        Me.lkpTelefon.Properties.ShowDropDown = DevExpress.XtraEditors.Controls.ShowDropDown.None
+        Me.lkpTelefon.Properties.ShowDropDown = DevExpress.XtraEditors.Controls.ShowDropDown.Never
         Me.lkpTelefon.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
         Me.lkpTelefon.Size = New System.Drawing.Size(100, 20)
         Me.lkpTelefon.TabIndex = 2
@@ -99,7 +99,7 @@ Partial Class uPanelCisla
         Me.lkpMail.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph, "", -1, True, True, True, EditorButtonImageOptions2, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject5, SerializableAppearanceObject6, SerializableAppearanceObject7, SerializableAppearanceObject8, "", Nothing, Nothing, DevExpress.Utils.ToolTipAnchor.[Default])})
         Me.lkpMail.Properties.NullText = ""
         Me.lkpMail.Properties.SearchMode = DevExpress.XtraEditors.Controls.SearchMode.AutoComplete
-        Me.lkpMail.Properties.ShowDropDown = DevExpress.XtraEditors.Controls.ShowDropDown.None
+        Me.lkpMail.Properties.ShowDropDown = DevExpress.XtraEditors.Controls.ShowDropDown.Never
         Me.lkpMail.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
         Me.lkpMail.Size = New System.Drawing.Size(100, 20)
         Me.lkpMail.TabIndex = 3
@@ -129,7 +129,7 @@ Partial Class uPanelCisla
         Me.lkpMobil.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph, "", -1, True, True, True, EditorButtonImageOptions3, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject9, SerializableAppearanceObject10, SerializableAppearanceObject11, SerializableAppearanceObject12, "", Nothing, Nothing, DevExpress.Utils.ToolTipAnchor.[Default])})
         Me.lkpMobil.Properties.NullText = ""
         Me.lkpMobil.Properties.SearchMode = DevExpress.XtraEditors.Controls.SearchMode.AutoComplete
-        Me.lkpMobil.Properties.ShowDropDown = DevExpress.XtraEditors.Controls.ShowDropDown.None
+        Me.lkpMobil.Properties.ShowDropDown = DevExpress.XtraEditors.Controls.ShowDropDown.Never
         Me.lkpMobil.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
         Me.lkpMobil.Size = New System.Drawing.Size(100, 20)
         Me.lkpMobil.TabIndex = 1

@@ -12,7 +12,7 @@ Imports DevExpress.Xpo
 Partial Public Class uPanelGridOrganizacia
     Inherits ObneDor.Fw.Win.uPanelGrid
 
-    Private Delegate Sub PriebehEventHandler(info1 As String, info2 As String, info3 As String, infoValue As Integer, Cancel As Boolean, Progress2 As Boolean)
+    Public Delegate Sub PriebehEventHandler(info1 As String, info2 As String, info3 As String, infoValue As Integer, Cancel As Boolean, Progress2 As Boolean)
 
     Private Async Sub BarButtonItemKontrolaBU_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemKontrolaBU.ItemClick
         ' Every organization in the unit of work is checked, not only those selected in the grid.
@@ -28,7 +28,7 @@ Partial Public Class uPanelGridOrganizacia
             swLog.WriteLine(New String("-"c, 80))
             Dim orgProcessed = 0
 
-            For Each org In organizacie
+            For Each org As tOrganizacia In organizacie
                 ' The flag is reset so the next run does not stop at once; the log still gets the
                 ' footer with the count so far.
                 If PomocneFunkcie.ProgressCancelled Then

@@ -32,13 +32,13 @@ Public Class uPanelGridRokPolOPF
                 ' match case-insensitive, and unknown keys are ignored.
                 Select Case lKluc
                     Case "OD"
-                        CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladOPF.Tpoh=? and DokladOPF.OBJ=true", eTpoh.Objednavka))
+                        CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladOPF.Tpoh=? and DokladOPF.OBJ=true", eTpoh.OD_PFV))
                     Case "PFV"
-                        CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladOPF.Tpoh=? and DokladOPF.PF=true", eTpoh.Objednavka))
+                        CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladOPF.Tpoh=? and DokladOPF.PF=true", eTpoh.OD_PFV))
                     Case "OV"
-                        CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladOPF.Tpoh=? and DokladOPF.OBJ=true", eTpoh.Vydajka))
+                        CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladOPF.Tpoh=? and DokladOPF.OBJ=true", eTpoh.OV_PFD))
                     Case "PFD"
-                        CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladOPF.Tpoh=? and DokladOPF.PF=true", eTpoh.Vydajka))
+                        CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladOPF.Tpoh=? and DokladOPF.PF=true", eTpoh.OV_PFD))
                 End Select
             Next
         End Sub

@@ -353,18 +353,18 @@ Partial Public Class uPanelKalendarEcoSun
         oGoogleKalendar = New GoogleKalendar(oAplikaciaWin, Me, calendarUOW)
 
         If oAplikaciaData.SpolocneAppData.Obvofen Then
-            BarEditItemUzivatelia.Visibility = BarItemVisibility.Always
-            BarEditItemUzivateliaViaceri.Visibility = BarItemVisibility.Never
+            BarEditItemUzivatelia.Visibility = XtraBars.BarItemVisibility.Always
+            BarEditItemUzivateliaViaceri.Visibility = XtraBars.BarItemVisibility.Never
 
         Else
-            BarEditItemUzivatelia.Visibility = BarItemVisibility.Never
-            BarEditItemUzivateliaViaceri.Visibility = BarItemVisibility.Always
+            BarEditItemUzivatelia.Visibility = XtraBars.BarItemVisibility.Never
+            BarEditItemUzivateliaViaceri.Visibility = XtraBars.BarItemVisibility.Always
         End If
 
         If oAplikaciaData.SpolocneAppData.Evtevo Then
-            BarEditItemPripady.Visibility = BarItemVisibility.Always
+            BarEditItemPripady.Visibility = XtraBars.BarItemVisibility.Always
         Else
-            BarEditItemPripady.Visibility = BarItemVisibility.Never
+            BarEditItemPripady.Visibility = XtraBars.BarItemVisibility.Never
         End If
 
     End Sub

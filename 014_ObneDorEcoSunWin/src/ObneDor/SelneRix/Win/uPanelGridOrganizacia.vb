@@ -208,7 +208,7 @@ Partial Public Class uPanelGridOrganizacia
             orgs = (From org As tOrganizacia In New XPQuery(Of tOrganizacia)(Uow)
                     Where org.ICO = ico.Ico).ToList
             ServisSpravaCount = ServisSpravaCount + orgs.Count
-            For Each org In orgs
+            For Each org As tOrganizacia In orgs
                 org.ServisnaSprava = My.Resources.Pro_uPanelGridOrganizacia_DuplicitaICO
             Next
         Next

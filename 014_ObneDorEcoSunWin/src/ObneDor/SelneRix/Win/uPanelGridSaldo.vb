@@ -36,7 +36,7 @@ Namespace Global.ObneDor.EcoSun.Win
 
 
             'Vymazanie predchadzajucej zvyraznenej bunky
-            GridView.FindFilterText = String.Empty
+            GridView.ApplyFindFilter(String.Empty)
 
             ' Filter
             GridView.FormatConditions.Clear()
@@ -376,19 +376,19 @@ Namespace Global.ObneDor.EcoSun.Win
                 ' Maps the agenda to the source document type and its number column. Any other
                 ' agenda is skipped.
                 Select Case Sal.Agenda
-                    Case eAgendaSaldo.FV
+                    Case eSaldoAgenda.FaktÃºryVystavenÃ©
                         TypDoklady = GetType(tDokladVE)
                         NazovSlpcaCisloDokl = NameOf(tDokladVE.CisloFa)
 
-                    Case eAgendaSaldo.PFA
+                    Case eSaldoAgenda.FaktÃºryPrijatÃ©
                         TypDoklady = GetType(tDokladPE)
                         NazovSlpcaCisloDokl = NameOf(tDokladPE.CisloFa)
 
-                    Case eAgendaSaldo.PF
+                    Case eSaldoAgenda.PredfaktÃºryVystavenÃ©
                         TypDoklady = GetType(tDokladODPFV)
                         NazovSlpcaCisloDokl = NameOf(tDokladODPFV.CisloPF)
 
-                    Case eAgendaSaldo.FAF
+                    Case eSaldoAgenda.PredfaktÃºryPrijatÃ©
                         TypDoklady = GetType(tDokladOVPFD)
                         NazovSlpcaCisloDokl = NameOf(tDokladOVPFD.CisloPF)
 
@@ -485,19 +485,19 @@ Namespace Global.ObneDor.EcoSun.Win
                 If Sal.OidZdroj.Equals(Guid.Empty) Then Continue For
 
                 Select Case Sal.Agenda
-                    Case eAgendaSaldo.FV
+                    Case eSaldoAgenda.FaktÃºryVystavenÃ©
                         TypDoklady = GetType(tDokladVE)
                         NazovSlpca = NameOf(tDokladVE.FA)
 
-                    Case eAgendaSaldo.PFA
+                    Case eSaldoAgenda.FaktÃºryPrijatÃ©
                         TypDoklady = GetType(tDokladPE)
                         NazovSlpca = NameOf(tDokladPE.FA)
 
-                    Case eAgendaSaldo.PF
+                    Case eSaldoAgenda.PredfaktÃºryVystavenÃ©
                         TypDoklady = GetType(tDokladODPFV)
                         NazovSlpca = NameOf(tDokladODPFV.PF)
 
-                    Case eAgendaSaldo.FAF
+                    Case eSaldoAgenda.PredfaktÃºryPrijatÃ©
                         TypDoklady = GetType(tDokladOVPFD)
                         NazovSlpca = NameOf(tDokladOVPFD.PF)
 

@@ -10,7 +10,7 @@ Imports ObneDor.Fw.Win
 Imports DevExpress.XtraTreeList.Columns
 
 Namespace Global.ObneDor.EcoSun.Win
-Class uPanelTreePripad
+Public Class uPanelTreePripad
     Inherits ObneDor.Fw.Win.uPanelFreeTree
 
     Private uow As UnitOfWorkSelneRix
@@ -174,7 +174,7 @@ Class uPanelTreePripad
         End If
         textPripady = MLString.ml_string(626, "Prípad")
         imageIndex = 0
-        For Each data In rVystup.ToList()
+        For Each data As Object In rVystup.ToList()
             ' A case already placed in the tree is warned about and skipped, not appended again.
             ' The Oid is added to dictnodeoid before recursing, so a child loop stops here.
             If dictnodeoid.ContainsKey(data.Oid) Then
