@@ -376,19 +376,19 @@ Namespace Global.ObneDor.EcoSun.Win
                 ' Maps the agenda to the source document type and its number column. Any other
                 ' agenda is skipped.
                 Select Case Sal.Agenda
-                    Case eSaldoAgenda.FaktÃºryVystavenÃ©
+                    Case eSaldoAgenda.FaktúryVystavené
                         TypDoklady = GetType(tDokladVE)
                         NazovSlpcaCisloDokl = NameOf(tDokladVE.CisloFa)
 
-                    Case eSaldoAgenda.FaktÃºryPrijatÃ©
+                    Case eSaldoAgenda.FaktúryPrijaté
                         TypDoklady = GetType(tDokladPE)
                         NazovSlpcaCisloDokl = NameOf(tDokladPE.CisloFa)
 
-                    Case eSaldoAgenda.PredfaktÃºryVystavenÃ©
+                    Case eSaldoAgenda.PredfaktúryVystavené
                         TypDoklady = GetType(tDokladODPFV)
                         NazovSlpcaCisloDokl = NameOf(tDokladODPFV.CisloPF)
 
-                    Case eSaldoAgenda.PredfaktÃºryPrijatÃ©
+                    Case eSaldoAgenda.PredfaktúryPrijaté
                         TypDoklady = GetType(tDokladOVPFD)
                         NazovSlpcaCisloDokl = NameOf(tDokladOVPFD.CisloPF)
 
@@ -485,19 +485,19 @@ Namespace Global.ObneDor.EcoSun.Win
                 If Sal.OidZdroj.Equals(Guid.Empty) Then Continue For
 
                 Select Case Sal.Agenda
-                    Case eSaldoAgenda.FaktÃºryVystavenÃ©
+                    Case eSaldoAgenda.FaktúryVystavené
                         TypDoklady = GetType(tDokladVE)
                         NazovSlpca = NameOf(tDokladVE.FA)
 
-                    Case eSaldoAgenda.FaktÃºryPrijatÃ©
+                    Case eSaldoAgenda.FaktúryPrijaté
                         TypDoklady = GetType(tDokladPE)
                         NazovSlpca = NameOf(tDokladPE.FA)
 
-                    Case eSaldoAgenda.PredfaktÃºryVystavenÃ©
+                    Case eSaldoAgenda.PredfaktúryVystavené
                         TypDoklady = GetType(tDokladODPFV)
                         NazovSlpca = NameOf(tDokladODPFV.PF)
 
-                    Case eSaldoAgenda.PredfaktÃºryPrijatÃ©
+                    Case eSaldoAgenda.PredfaktúryPrijaté
                         TypDoklady = GetType(tDokladOVPFD)
                         NazovSlpca = NameOf(tDokladOVPFD.PF)
 
