@@ -58,7 +58,7 @@ Public Class uPanelGridCislo
 					' HTTP ends up with the "tel" tag.
 					If oAplikaciaData.Nastavenia.Global.CrmXapiPouzivat Then
 
-						If tc.TypID = 2 Or tc.TypID = 1 Then
+						If tc.TypCisla.TypID = 2 Or tc.TypCisla.TypID = 1 Then
 							e.RepositoryItem = _repositoryHyperlinkEdit
 							e.RepositoryItem.Tag = "tel"
 							e.Column.Tag = "tel"

@@ -67,9 +67,9 @@ Public Class uPanelOsoba
         CType(lkpOsoba.Properties, DevExpress.XtraEditors.Repository.RepositoryItemTextEdit).NullValuePrompt = My.Resources.Meno_Priezvisko
         lkpOsoba.InitProperties(EditUnitOfWork)
 
-        SpolFun.BindXpoLookup(lkpTelefon, NameOf(tCislo.Cislo), Nothing, "Mobil!", {NameOf(tCislo.Cislo), NameOf(tCislo.Popis)}, ZoznamOsob, 0)
+        SpolFun.BindXpoLookup(lkpTelefon, NameOf(tKomunikacneCislo.Cislo), Nothing, "Mobil!", {NameOf(tKomunikacneCislo.Cislo), NameOf(tKomunikacneCislo.Popis)}, ZoznamOsob, 0)
         lkpTelefon.InitProperties(EditUnitOfWork, eTypCisla.Mobil)
-        SpolFun.BindXpoLookup(lkpMail, NameOf(tCislo.Cislo), Nothing, "Mail!", {NameOf(tCislo.Cislo), NameOf(tCislo.Popis)}, ZoznamOsob, 0)
+        SpolFun.BindXpoLookup(lkpMail, NameOf(tKomunikacneCislo.Cislo), Nothing, "Mail!", {NameOf(tKomunikacneCislo.Cislo), NameOf(tKomunikacneCislo.Popis)}, ZoznamOsob, 0)
         lkpMail.InitProperties(EditUnitOfWork, eTypCisla.Mail)
 
         SpolFun.BindXpoLookupView(lkpZaradenie, NameOf(tZaradenieOsoby.Funkcia), DataSpolFun.GetView(Of tZaradenieOsoby)(EditUnitOfWork, Nothing, Nothing), _
