@@ -16,7 +16,7 @@ Imports System.Runtime.CompilerServices
 Imports System.Linq
 Imports DevExpress.Utils.Taskbar
 Imports System.Windows.Forms
-Imports MLString = ObneDor.Fw.Data.MLString
+Imports MLString = ObneDor.EcoSun.Win.MLString
 Partial Public Class uPanelKalendarEcoSun
     Inherits uPanelKalendar
 

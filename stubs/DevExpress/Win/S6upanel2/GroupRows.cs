@@ -71,3 +71,42 @@ namespace DevExpress.XtraEditors.ViewInfo
         public virtual void CalcViewInfo(System.Drawing.Graphics g = null) { }
     }
 }
+
+namespace DevExpress.Data
+{
+    public partial class BaseGridController
+    {
+        /// <summary>Recalculates the summaries; the stand-in's views compute none (as UpdateTotalSummary).</summary>
+        public virtual void CalcSummary() { }
+    }
+}
+
+namespace DevExpress.XtraGrid.Views.Grid
+{
+    public partial class GridView
+    {
+        DevExpress.Data.BaseGridController dataController;
+        /// <summary>The view's data controller (made by CreateDataController on first use).</summary>
+        public DevExpress.Data.BaseGridController DataController => dataController ?? (dataController = CreateDataController());
+    }
+}
+
+namespace DevExpress.XtraGrid.Views.Grid
+{
+    /// <summary>Args of ShowingPopupEditForm: the edit form about to be shown for a row (EditingMode EditForm).</summary>
+    public partial class ShowingPopupEditFormEventArgs : System.EventArgs
+    {
+        public ShowingPopupEditFormEventArgs(System.Windows.Forms.Form editForm, int rowHandle) { EditForm = editForm; RowHandle = rowHandle; }
+        public System.Windows.Forms.Form EditForm { get; }
+        public int RowHandle { get; }
+        public bool Allow { get; set; } = true;
+    }
+    public delegate void ShowingPopupEditFormEventHandler(object sender, ShowingPopupEditFormEventArgs e);
+
+    public partial class GridView
+    {
+        /// <summary>Raised before the popup edit form of EditingMode EditForm is shown; the stand-in edits rows in
+        /// place, so it shows no such form.</summary>
+        public event ShowingPopupEditFormEventHandler ShowingPopupEditForm;
+    }
+}
