@@ -33,7 +33,7 @@ Public Class uPanelGridDruhUctDokladu
     Public Sub ZvyraznitNeplatneTypy()
 
         ' Gives the expression "[Neplatny]=True".
-        Dim Criteria As String = String.Format("[{0}]=True", NameOf(Data.tDruhUctDokladu.Neplatny))
+        Dim Criteria As String = String.Format("[{0}]=True", NameOf(EcoSun.Data.tDruhUctDokladu.Neplatny))
 
         ' SetRowStyle may run more than once; this check keeps the strikeout condition from being
         ' added to GridView twice.
@@ -70,7 +70,7 @@ Public Class uPanelGridDruhUctDokladu
                 ' The ? placeholder takes the False passed to Parse.
                 Me.CriteriaVyber =
                                  DevExpress.Data.Filtering.CriteriaOperator.Parse(
-                                 String.Format("{0}=?", NameOf(Data.tDruhUctDokladu.Neplatny)), False)
+                                 String.Format("{0}=?", NameOf(EcoSun.Data.tDruhUctDokladu.Neplatny)), False)
             End If
         End Sub
 

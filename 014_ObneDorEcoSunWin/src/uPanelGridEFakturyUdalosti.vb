@@ -29,7 +29,7 @@ Public Class uPanelGridEFakturyUdalosti
         ElseIf EditObjekt.PrilohaXML Is Nothing Then
             Fw.Win.Info.Zakaz("Označený riadok nemá prílohu")
         Else
-            Dim r = Data.EFakturaNahlad.ZobrazNahladXML(ADE, EditObjekt.PrilohaXML)
+            Dim r = EcoSun.Data.EFakturaNahlad.ZobrazNahladXML(ADE, EditObjekt.PrilohaXML)
             ' A non-empty second tuple item is error text, shown to the user.
             If r.Item2.IsNotEmpty Then Fw.Win.Info.Zakaz(r.Item2)
         End If
@@ -41,7 +41,7 @@ Public Class uPanelGridEFakturyUdalosti
         ElseIf EditObjekt.PrilohaXML Is Nothing Then
             Fw.Win.Info.Zakaz("Označený riadok nemá prílohu")
         Else
-            Dim r = Data.EFakturaNahlad.OtvorXmlVDefaultEditore(ADE, EditObjekt.PrilohaXML)
+            Dim r = EcoSun.Data.EFakturaNahlad.OtvorXmlVDefaultEditore(ADE, EditObjekt.PrilohaXML)
             If r.Item2.IsNotEmpty Then Fw.Win.Info.Zakaz(r.Item2)
         End If
     End Sub

@@ -345,7 +345,7 @@ Partial Public Class uPanelGridOrganizacia
     OknoNaVyberCesty = setGlobFenrevel.Ralvevio_priExporteImporteZobrazovatOknoNaVyberCesty
     CestaPresna = setGlobFenrevel.Ralvevio_cestaPreExportOdberatel
 
-    Dim saveFile As New SaveFileDialog()
+    Dim saveFile As New System.Windows.Forms.SaveFileDialog()
     saveFile.FileName = "odberatel.xml"
     ' The Ralvevio export folder is only the starting folder. RestoreDirectory brings the process's
     ' current directory back after the dialog closes.

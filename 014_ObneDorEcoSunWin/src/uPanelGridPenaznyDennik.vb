@@ -395,7 +395,7 @@ Public Class uPanelGridPenaznyDennik
                     For Each p As tPenaznyDennik In val
                         ' The old movement is labelled even when it is missing or has no type, so
                         ' every change can be logged.
-                        Dim lstarePp As String = If(p.PohybClenenie Is Nothing, "[bez pohybu]", If(IsEmpty(p.PohybClenenie.DruhPohybu), "[pohyb nemá vyplený druh]", p.PohybClenenie.DruhPohybu))
+                        Dim lstarePp As String = If(p.PohybClenenie Is Nothing, "[bez pohybu]", If(ExtensionsString.IsEmpty(p.PohybClenenie.DruhPohybu), "[pohyb nemá vyplený druh]", p.PohybClenenie.DruhPohybu))
                         p.PohybClenenie = lnovy
                         Dim lstrmessage = $"Položka oid: {p.Oid}, položka: {p.Polozka}, poznámka: {p.Poznamka}, zmena pohybu PD: {lstarePp} -> {lnovy.DruhPohybu}"
                         ' The counter shows total/current, for example "25/3" for the third of 25
@@ -473,7 +473,7 @@ Public Class uPanelGridPenaznyDennik
         ' The condition must exist before this call, because ZmenFarbuAktaulenVybranehoDokladu
         ' does nothing while it is Nothing.
         ZmenFarbuAktaulenVybranehoDokladu()
-        styleConditionAktivny.Condition = FormatConditionEnum.Expression
+        styleConditionAktivny.Condition = DevExpress.XtraGrid.FormatConditionEnum.Expression
         styleConditionAktivny.Appearance.ForeColor = Color.MediumBlue
         styleConditionAktivny.Appearance.Options.UseForeColor = True
         styleConditionAktivny.ApplyToRow = True

@@ -142,7 +142,7 @@ Partial Public Class uPanelGridProjekt
 
             Dim organizacie = zoznamPripadov.Where(Function(p) p.Organizacia IsNot Nothing). _
                                      Select(Function(p) p.Organizacia).Distinct().ToList()
-            Dim prazdne = zoznamPripadov.Count(Function(p) p.Organizacia Is Nothing)
+            Dim prazdne = zoznamPripadov.AsEnumerable().Count(Function(p) p.Organizacia Is Nothing)
             ' A non-zero count converts to True.
             If prazdne Then Info.Oznam($"{prazdne} prípadov nemá organizáciu. Boli preskočené")
 
@@ -162,7 +162,7 @@ Partial Public Class uPanelGridProjekt
             ' generátor bezpečný na kryptografický kľúč (CSPRNG)
             ' komplikované, stačí aj Random()
 
-            Using crypto = Security.Cryptography.RandomNumberGenerator.Create()
+            Using crypto = Global.System.Security.Cryptography.RandomNumberGenerator.Create()
                 ' VB sizes arrays by upper bound, so this holds 11 bytes. The first 5 can form a
                 ' login and the last 6 form the password, so generated logins have 5 characters
                 ' and passwords 6.

@@ -75,7 +75,7 @@ Partial Public Class uPanelGridProjekt
                     Info.Oznam(Pro_uPanelGridProjekt_PrepocetHodnotyZapoziciekPoSkladochBeziNaPozadiPriebehNebude)
                     ' Parallel.ForEach returns only after every job is processed, so the
                     ' completion message waits for all of them.
-                    Await Task.Run(Sub() Parallel.ForEach(oLOid, Sub(lzakazkaOid) PrepocitajHodnotyZapoziciekZakazky(lzakazkaOid)))
+                    Await Global.System.Threading.Tasks.Task.Run(Sub() Parallel.ForEach(oLOid, Sub(lzakazkaOid) PrepocitajHodnotyZapoziciekZakazky(lzakazkaOid)))
                     Info.Oznam(Pro_uPanelGridProjekt_PrepocetHodnotyZapoziciekPoSkladochDokonceny)
                 End If
             End Using

@@ -154,7 +154,7 @@ Partial Public Class uPanelGridSaldo
     Protected Overrides Sub OnColumnSorting(column As GridColumn)
         ' Sorting by organization name adds due date as the secondary order; sorting by type adds
         ' document number.
-        If column.FieldName = $"{NameOf(tSaldo.Organizacia)}.{NameOf(tOrganizacie.Nazov)}" Then
+        If column.FieldName = $"{NameOf(tSaldo.Organizacia)}.{NameOf(tOrganizacia.Nazov)}" Then
             SetColumnSorting(column, NameOf(tSaldo.DatumSplatnosti))
         ElseIf column.FieldName = $"{NameOf(tSaldo.Typ)}" Then
             SetColumnSorting(column, NameOf(tDoklad.CisloDokladu))
