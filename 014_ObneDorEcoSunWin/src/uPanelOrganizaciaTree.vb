@@ -897,7 +897,7 @@ Public Class uPanelOrganizaciaTree
                 If TypeOf lobjekt Is tPriloha Then
                     OtvorPrilohu(CType(lobjekt, tPriloha).Oid)
                 Else
-                    CType(MainForm, bMDIMain).SpustEditOknoEditObj(lobjekt, Nothing, oAplikaciaWin, Nothing, EditMod.Existujuci, Nothing, Nothing, "", Nothing, Nothing, Nothing)
+                    CType(AplikaciaWin.MainForm, bMDIMain).SpustEditOknoEditObj(lobjekt, Nothing, oAplikaciaWin, Nothing, EditMod.Existujuci, Nothing, Nothing, "", Nothing, Nothing, Nothing)
                 End If
                 ' The tree is rebuilt right after the editor call returns, in a new unit of work.
                 AddNodeParent()

@@ -992,7 +992,7 @@ Public Class uPanelStromKarty
         End If
     End Sub
 
-    Private Sub TreeList1_CustomRowFilter(sender As Object, e As CustomRowFilterEventArgs) Handles TreeList1.CustomRowFilter
+    Private Sub TreeList1_CustomRowFilter(sender As Object, e As DevExpress.XtraTreeList.CustomRowFilterEventArgs) Handles TreeList1.CustomRowFilter
         If BarCheckItemIbaVybrateVetvy.Checked Then
             e.Visible = JeNiecoZaskrtnute(e.Node)
             e.Handled = True
