@@ -90,7 +90,7 @@ Partial Public Class EditSaldoUhrada
                 dwn.OidZdroj = EditPD.EditObjectPol.Oid
                 dwn.RokZdroja = EditUnitOfWork.AplikaciaData.ROT.AppRok.Rok
                 dwn.Tabulka = EditPD.EditObjectPol.GetType.ToString
-                dwn.Typ = eSaldoPolTyp.Uhrada
+                dwn.Typ = eSaldoPolTyp.Úhrada
                 ' The links go both ways: the payment points at the cash item and the cash item at
                 ' the payment and saldo.
                 EditPD.EditObjectPol.Uhrada = dwn
@@ -100,8 +100,8 @@ Partial Public Class EditSaldoUhrada
                 layZapisatDoPokladne.Text = "Zapísané do pokladne"
                 If ObvofenPredpisanaUhrada Then
                     ' FindObject gives Nothing when no record has this code or number.
-                    PokladnicnyDokladPol.PredkontaciaPU = EditPD.EditUnitOfWork.FindObject(Of tPredkontaciaPU)(CriteriaOperator.Parse($"{tPredkontaciaPU.FN.Kod} = ?", "vf05"))
-                    dwn.HS = EditPD.EditUnitOfWork.FindObject(Of tHS)(CriteriaOperator.Parse($"{tHS.FN.Cislo} = ?", "1"))
+                    PokladnicnyDokladPol.PredkontaciaPU = EditPD.EditUnitOfWork.FindObject(Of tPredkontaciaPU)(CriteriaOperator.Parse($"{NameOf(tPredkontaciaPU.Kod)} = ?", "vf05"))
+                    dwn.HS = EditPD.EditUnitOfWork.FindObject(Of tHS)(CriteriaOperator.Parse($"{NameOf(tHS.Cislo)} = ?", "1"))
                     PokladnicnyDokladPol.HS = dwn.HS
                     PokladnicnyDokladPol.Poznamka = EditSaldo.DajPoznamkuUhrady()
                 End If
@@ -255,7 +255,7 @@ Partial Public Class EditSaldoUhrada
 
         If NovyPD Then
             ' Payments are entered with the zero VAT rate, and the rate cannot be changed.
-            EditPD.EditObjectPol.DphSadzba = EditUnitOfWork.FindObject(Of tDphSadzba)(CriteriaOperator.Parse($"{tDphSadzba.FN.Percento} = 0"))
+            EditPD.EditObjectPol.DphSadzba = EditUnitOfWork.FindObject(Of tDphSadzba)(CriteriaOperator.Parse($"{NameOf(tDphSadzba.Percento)} = 0"))
             If EditPD.pBLookUpEditDphSadzba IsNot Nothing Then EditPD.pBLookUpEditDphSadzba.Enabled = False
 
             ' The rate and the CM amounts are filled only for a foreign-currency cash desk.
@@ -266,7 +266,7 @@ Partial Public Class EditSaldoUhrada
             ' than for a receivable: Vydaj pays a debt as an expense but a receivable as income.
             If EditSaldo.Rozdiel < 0 Then
                 'Uhrada dlžoby
-                If EditSaldo.TypPlatby = eTypPlatbySaldo.Vydaj Then
+                If EditSaldo.TypPlatby = eTypPlatbySaldo.Výdaj Then
                     If EditPD.EditObjectPol.PokladnaDoklad.Pokladna.Devizova = True Then
                         EditPD.EditObjectPol.VydajCM = dwn.CmUhrada
                     End If
@@ -279,7 +279,7 @@ Partial Public Class EditSaldoUhrada
                 End If
             Else
                 'uhrada pohladavky
-                If EditSaldo.TypPlatby = eTypPlatbySaldo.Vydaj Then
+                If EditSaldo.TypPlatby = eTypPlatbySaldo.Výdaj Then
                     If EditPD.EditObjectPol.PokladnaDoklad.Pokladna.Devizova Then
                         EditPD.EditObjectPol.PrijemCM = dwn.CmUhrada
                     End If
@@ -386,7 +386,7 @@ Partial Public Class EditSaldoUhrada
 
         Dim typ As eFormaUhrady = CInt(e.NewValue)
 
-        If typ = eFormaUhrady.Karta Then
+        If typ = eFormaUhrady.PlatobnaKarta Then
             ' Only a warning; the card payment is still accepted.
             If ADE.Licencie.AppSHOP AndAlso
                Not ADE.Nastavenia.PocitacShop.FiscalTyp = FiscalEcoSun.eTypFiscal.Ziadny AndAlso
@@ -416,7 +416,7 @@ Partial Public Class EditSaldoUhrada
         ' PU or JU modules this needs a chosen cash desk; without them it always does.
         If AplikaciaData.SpolocneAppData.Moduly.Shop Then
             'máme SHOP-a
-            If formaUhr = eFormaUhrady.Karta Then
+            If formaUhr = eFormaUhrady.PlatobnaKarta Then
 
                 If EditSaldo.Agenda = eSaldoAgenda.Pohladavky Or EditSaldo.Agenda = eSaldoAgenda.Zavazky Then
 

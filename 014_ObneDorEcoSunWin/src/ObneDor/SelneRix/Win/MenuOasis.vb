@@ -4,9 +4,16 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class MenuOasis
     Inherits ObneDor.Fw.Win.MenuMain
+
+    ''' <summary>SelneRix spelling of the main window (MainHlavneOknoEcoSun).</summary>
+    Private ReadOnly Property MainHlavneOknoSelneRix As frmMDIEcoSunMain
+        Get
+            Return MainHlavneOknoEcoSun
+        End Get
+    End Property
 
     ''' <summary>
     ''' Sets Visibility on every menu item from the enabled modules, the licence edition, the
