@@ -74,7 +74,7 @@ namespace DevExpress.Spreadsheet
         internal RowCollection(XElement data) { this.data = data; }
         static int Num(XElement r) => (int?)r.Attribute("r") ?? 0;
         public int LastUsedIndex => data == null || !data.Elements().Any() ? -1 : data.Elements().Max(Num) - 1;
-        public Row this[int index] => new Row(data?.Elements().FirstOrDefault(r => Num(r) == index + 1));
+        public Row this[int index] => new Row(data?.Elements().FirstOrDefault(r => Num(r) == index + 1)) { xlRow = xl?.Row(index + 1), kniha = kniha };
         public void Remove(int index)
         {
             if (data == null) return;

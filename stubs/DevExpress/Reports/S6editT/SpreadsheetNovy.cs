@@ -77,7 +77,7 @@ namespace DevExpress.Spreadsheet
         internal Worksheet(IXLWorksheet ws, Workbook wb)
         {
             xl = ws; kniha = wb; nazov = ws.Name;
-            Rows = new RowCollection(null) { xl = ws };
+            Rows = new RowCollection(null) { xl = ws, kniha = wb };
             Columns = new ColumnCollection(ws);
             Pictures = new PictureCollection(this);
         }
