@@ -112,7 +112,7 @@ namespace DevExpress.XtraEditors
 
     public partial class TokenEdit
     {
-        public new RepositoryItemTokenEdit Properties => (RepositoryItemTokenEdit)((BaseEdit)this).Properties;
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)] public new RepositoryItemTokenEdit Properties => (RepositoryItemTokenEdit)((BaseEdit)this).Properties;
         public event TokenEditValidateTokenEventHandler ValidateToken { add => Properties.ValidateToken += value; remove => Properties.ValidateToken -= value; }
         public event TokenEditCustomDrawTokenGlyphEventHandler CustomDrawTokenGlyph { add => Properties.CustomDrawTokenGlyph += value; remove => Properties.CustomDrawTokenGlyph -= value; }
         public event TokenEditBeforeShowPopupPanelEventHandler BeforeShowPopupPanel { add => Properties.BeforeShowPopupPanel += value; remove => Properties.BeforeShowPopupPanel -= value; }
