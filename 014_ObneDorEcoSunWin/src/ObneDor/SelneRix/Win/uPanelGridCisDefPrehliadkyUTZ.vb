@@ -1,6 +1,6 @@
 Option Compare Text
 Imports ObneDor.EcoSun.Win
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class uPanelGridCisDefPrehliadkyUTZ
 
     Public Sub New()

@@ -11,7 +11,7 @@ Imports DevExpress.XtraTreeList.Nodes
 Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraGrid
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class uPanelGridKategorieStromPolozky
     Public parentPanelMainKategorie As MainPanelKategorieStrom
     Private _parentNode As TreeListNode

@@ -7,7 +7,7 @@ Imports DevExpress.XtraLayout
 Imports ObneDor.Fw.Win
 Imports DevExpress.Xpo
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Partial Public Class uPanelGridSkolenie : Inherits Fw.Win.uPanelGrid
 
     Public Sub New()

@@ -6,7 +6,7 @@ Imports DevExpress.Data.Filtering
 Imports ObneDor.SelneRix.Data
 Imports DevExpress.XtraEditors
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class uPanelGridSms
     Private Enum eFilterTyp
         <DescriptionEN("All")> Vsetky

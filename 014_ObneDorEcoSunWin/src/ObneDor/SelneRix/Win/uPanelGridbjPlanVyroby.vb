@@ -7,7 +7,7 @@ Imports DevExpress.XtraBars
 Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.Xpo
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class uPanelGridbjPlanVyroby
 
     Public Sub New()

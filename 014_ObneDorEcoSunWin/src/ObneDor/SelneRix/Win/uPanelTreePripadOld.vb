@@ -5,7 +5,7 @@ Imports ObneDor.Fw.Data
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraWizard
 Imports System.Windows.Forms
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class uPanelTreePripadOld
     Inherits uPanelFreeTree
 
