@@ -739,7 +739,7 @@ Public Class uPanelGridSaldoPol
 
         <Display(GroupName:=Main)>
         <DataType(DataType.Date)>
-        <DisplayFormat(ApplyFormatInEditMode:=True, DataFormatString:="dd.MM.yyyy", ConvertEmptyStringToNull:=True)>
+        <ComponentModel.DataAnnotations.DisplayFormat(ApplyFormatInEditMode:=True, DataFormatString:="dd.MM.yyyy", ConvertEmptyStringToNull:=True)>
         Public Property Datum As Date
     End Class
 

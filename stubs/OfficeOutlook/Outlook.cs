@@ -19,7 +19,7 @@ namespace Microsoft.Office.Interop.Outlook
         public IEnumerator GetEnumerator() => Items.GetEnumerator();
     }
 
-    public class Explorer { public Selection Selection { get; } = new Selection(); }
+    public partial class Explorer { public Selection Selection { get; } = new Selection(); }
 
     public enum OlDefaultFolders { olFolderDeletedItems = 3, olFolderOutbox = 4, olFolderSentMail = 5, olFolderInbox = 6, olFolderCalendar = 9, olFolderContacts = 10, olFolderTasks = 13 }
     public enum OlItemType { olMailItem = 0, olAppointmentItem = 1, olContactItem = 2, olTaskItem = 3 }
@@ -49,7 +49,7 @@ namespace Microsoft.Office.Interop.Outlook
         public object Add(object type = null) => new AppointmentItem { Owner = this };
     }
 
-    public class MAPIFolder
+    public partial class MAPIFolder
     {
         public string Name { get; internal set; }
         public Items Items { get; } = new Items();
@@ -75,7 +75,7 @@ namespace Microsoft.Office.Interop.Outlook
         public NameSpace GetNamespace(string type) => new NameSpace();
     }
 
-    public class MailItem
+    public partial class MailItem
     {
         public string Subject { get; set; } = "";
         public string SenderEmailAddress { get; set; } = "";
