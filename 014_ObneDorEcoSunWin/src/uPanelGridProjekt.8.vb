@@ -70,12 +70,12 @@ Partial Public Class uPanelGridProjekt
                     ' Only Oids cross to the workers; objects loaded in oUnitOfWork stay bound to
                     ' that session.
                     Dim oLOid = (From p As tPripad In oLZakazky
-                                 Where p.Typ = eTypPripadu.Zakazka
+                                 Where p.Typ = eTypPripadu.Zákazka
                                  Select p.Oid).ToList
                     Info.Oznam(Pro_uPanelGridProjekt_PrepocetHodnotyZapoziciekPoSkladochBeziNaPozadiPriebehNebude)
                     ' Parallel.ForEach returns only after every job is processed, so the
                     ' completion message waits for all of them.
-                    Await Task.Run(Sub() Parallel.ForEach(oLOid, Sub(lzakazkaOid) PrepocitajHodnotyZapoziciekZakazky(lzakazkaOid)))
+                    Await Global.System.Threading.Tasks.Task.Run(Sub() Parallel.ForEach(oLOid, Sub(lzakazkaOid) PrepocitajHodnotyZapoziciekZakazky(lzakazkaOid)))
                     Info.Oznam(Pro_uPanelGridProjekt_PrepocetHodnotyZapoziciekPoSkladochDokonceny)
                 End If
             End Using

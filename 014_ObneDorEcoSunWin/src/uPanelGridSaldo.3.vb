@@ -27,7 +27,7 @@ Partial Public Class uPanelGridSaldo
     End Sub
 
     Public Overrides Sub SetBarBackgroundColor()
-        BarBackgroundColor = Konstanty.BackColorSaldo
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorSaldo
     End Sub
 
     Public ReadOnly Property EditSaldo() As tSaldo
@@ -154,7 +154,7 @@ Partial Public Class uPanelGridSaldo
     Protected Overrides Sub OnColumnSorting(column As GridColumn)
         ' Sorting by organization name adds due date as the secondary order; sorting by type adds
         ' document number.
-        If column.FieldName = $"{NameOf(tSaldo.Organizacia)}.{NameOf(tOrganizacie.Nazov)}" Then
+        If column.FieldName = $"{NameOf(tSaldo.Organizacia)}.{NameOf(tOrganizacia.Nazov)}" Then
             SetColumnSorting(column, NameOf(tSaldo.DatumSplatnosti))
         ElseIf column.FieldName = $"{NameOf(tSaldo.Typ)}" Then
             SetColumnSorting(column, NameOf(tDoklad.CisloDokladu))

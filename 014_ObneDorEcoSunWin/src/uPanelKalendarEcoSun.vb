@@ -16,7 +16,7 @@ Imports System.Runtime.CompilerServices
 Imports System.Linq
 Imports DevExpress.Utils.Taskbar
 Imports System.Windows.Forms
-Imports MLString = ObneDor.Fw.Data.MLString
+Imports MLString = ObneDor.EcoSun.Win.MLString
 Partial Public Class uPanelKalendarEcoSun
     Inherits uPanelKalendar
 
@@ -353,18 +353,18 @@ Partial Public Class uPanelKalendarEcoSun
         oGoogleKalendar = New GoogleKalendar(oAplikaciaWin, Me, calendarUOW)
 
         If oAplikaciaData.SpolocneAppData.Obvofen Then
-            BarEditItemUzivatelia.Visibility = BarItemVisibility.Always
-            BarEditItemUzivateliaViaceri.Visibility = BarItemVisibility.Never
+            BarEditItemUzivatelia.Visibility = XtraBars.BarItemVisibility.Always
+            BarEditItemUzivateliaViaceri.Visibility = XtraBars.BarItemVisibility.Never
 
         Else
-            BarEditItemUzivatelia.Visibility = BarItemVisibility.Never
-            BarEditItemUzivateliaViaceri.Visibility = BarItemVisibility.Always
+            BarEditItemUzivatelia.Visibility = XtraBars.BarItemVisibility.Never
+            BarEditItemUzivateliaViaceri.Visibility = XtraBars.BarItemVisibility.Always
         End If
 
         If oAplikaciaData.SpolocneAppData.Evtevo Then
-            BarEditItemPripady.Visibility = BarItemVisibility.Always
+            BarEditItemPripady.Visibility = XtraBars.BarItemVisibility.Always
         Else
-            BarEditItemPripady.Visibility = BarItemVisibility.Never
+            BarEditItemPripady.Visibility = XtraBars.BarItemVisibility.Never
         End If
 
     End Sub
@@ -680,11 +680,11 @@ Partial Public Class uPanelKalendarEcoSun
             ' task form is used.
             If PrvokUdalostiZKalendara?.Cmms Then
                 Select Case PrvokUdalostiZKalendara.TypUdrzby
-                    Case eTypUdrzby.Porucha
+                    Case eTypUdrzby.Neplánovaná
                         AppForm = New EditPoziadavka(EditParametre)
-                    Case eTypUdrzby.Udržba
+                    Case eTypUdrzby.Plánovaná
                         AppForm = New EditPlanovanieUdrzby(EditParametre)
-                    Case eTypUdrzby.Pravidelná
+                    Case eTypUdrzby.Prediktívna
 
                 End Select
             Else

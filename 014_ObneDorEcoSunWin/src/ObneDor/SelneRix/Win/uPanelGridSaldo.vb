@@ -36,7 +36,7 @@ Namespace Global.ObneDor.EcoSun.Win
 
 
             'Vymazanie predchadzajucej zvyraznenej bunky
-            GridView.FindFilterText = String.Empty
+            GridView.ApplyFindFilter(String.Empty)
 
             ' Filter
             GridView.FormatConditions.Clear()
@@ -112,8 +112,8 @@ Namespace Global.ObneDor.EcoSun.Win
                 Me.RepositoryItemCheckEditPV.Caption = Me.SaldoHelper.DokladPol.TypPlatby.ToString()
                 If Me.ADE.SpolocneAppData.Moduly.Pu Then Me.BarEditItemNekontrolovatSumu.Visibility = DevExpress.XtraBars.BarItemVisibility.Always
 
-                If Me.SaldoHelper.DokladPol.TypPlatby = eTypPlatbySaldo.Pohladavka Then
-                    Me.VyberTypNorritec.UplatniCriteria(eTypNorritec.Pohladavka)
+                If Me.SaldoHelper.DokladPol.TypPlatby = eTypPlatbySaldo.Príjem Then
+                    Me.VyberTypNorritec.UplatniCriteria(eTypNorritec.Pohľadávky)
                 Else
                     ' Every payment type other than Pohladavka gets the value -1.
                     Me.VyberTypNorritec.UplatniCriteria(CType(-1, eTypNorritec))
@@ -376,19 +376,19 @@ Namespace Global.ObneDor.EcoSun.Win
                 ' Maps the agenda to the source document type and its number column. Any other
                 ' agenda is skipped.
                 Select Case Sal.Agenda
-                    Case eAgendaSaldo.FV
+                    Case eSaldoAgenda.FaktúryVystavené
                         TypDoklady = GetType(tDokladVE)
                         NazovSlpcaCisloDokl = NameOf(tDokladVE.CisloFa)
 
-                    Case eAgendaSaldo.PFA
+                    Case eSaldoAgenda.FaktúryPrijaté
                         TypDoklady = GetType(tDokladPE)
                         NazovSlpcaCisloDokl = NameOf(tDokladPE.CisloFa)
 
-                    Case eAgendaSaldo.PF
+                    Case eSaldoAgenda.PredfaktúryVystavené
                         TypDoklady = GetType(tDokladODPFV)
                         NazovSlpcaCisloDokl = NameOf(tDokladODPFV.CisloPF)
 
-                    Case eAgendaSaldo.FAF
+                    Case eSaldoAgenda.PredfaktúryPrijaté
                         TypDoklady = GetType(tDokladOVPFD)
                         NazovSlpcaCisloDokl = NameOf(tDokladOVPFD.CisloPF)
 
@@ -485,19 +485,19 @@ Namespace Global.ObneDor.EcoSun.Win
                 If Sal.OidZdroj.Equals(Guid.Empty) Then Continue For
 
                 Select Case Sal.Agenda
-                    Case eAgendaSaldo.FV
+                    Case eSaldoAgenda.FaktúryVystavené
                         TypDoklady = GetType(tDokladVE)
                         NazovSlpca = NameOf(tDokladVE.FA)
 
-                    Case eAgendaSaldo.PFA
+                    Case eSaldoAgenda.FaktúryPrijaté
                         TypDoklady = GetType(tDokladPE)
                         NazovSlpca = NameOf(tDokladPE.FA)
 
-                    Case eAgendaSaldo.PF
+                    Case eSaldoAgenda.PredfaktúryVystavené
                         TypDoklady = GetType(tDokladODPFV)
                         NazovSlpca = NameOf(tDokladODPFV.PF)
 
-                    Case eAgendaSaldo.FAF
+                    Case eSaldoAgenda.PredfaktúryPrijaté
                         TypDoklady = GetType(tDokladOVPFD)
                         NazovSlpca = NameOf(tDokladOVPFD.PF)
 
