@@ -885,7 +885,7 @@ Public Class ParametreBase
         ' 99=Legacy
         '
         Select Case Typ
-            Case eTypFiscal.Nepouzivam
+            Case eTypFiscal.Nedefinovany
                 Me.SchovajNod(1303, False)
                 Me.SchovajNod(1304, False)
                 Me.SchovajNod(1310, False)
@@ -893,7 +893,7 @@ Public Class ParametreBase
                 Me.SchovajNod(1312, False)
                 Me.SchovajNod(1313, False)
                 '
-            Case eTypFiscal.Datecs
+            Case eTypFiscal.ElcomEFox
                 Me.SchovajNod(1303, True)
                 Me.SchovajNod(1304, False)
                 Me.SchovajNod(1310, False)
@@ -901,7 +901,7 @@ Public Class ParametreBase
                 Me.SchovajNod(1312, False)
                 Me.SchovajNod(1313, False)
                 '
-            Case eTypFiscal.EFD
+            Case eTypFiscal.BowaPegasFM
                 Me.SchovajNod(1303, False)
                 Me.SchovajNod(1304, True)
                 Me.SchovajNod(1310, False)
@@ -909,7 +909,7 @@ Public Class ParametreBase
                 Me.SchovajNod(1312, False)
                 Me.SchovajNod(1313, False)
                 '
-            Case eTypFiscal.DigiFisk
+            Case eTypFiscal.TaxIS
                 Me.SchovajNod(1303, False)
                 Me.SchovajNod(1304, False)
                 Me.SchovajNod(1310, True)
@@ -917,7 +917,7 @@ Public Class ParametreBase
                 Me.SchovajNod(1312, False)
                 Me.SchovajNod(1313, False)
                 '
-            Case eTypFiscal.ISL
+            Case eTypFiscal.EFoxEKasa
                 Me.SchovajNod(1303, False)
                 Me.SchovajNod(1304, False)
                 Me.SchovajNod(1310, False)
@@ -925,7 +925,7 @@ Public Class ParametreBase
                 Me.SchovajNod(1312, False)
                 Me.SchovajNod(1313, False)
                 '
-            Case eTypFiscal.NavFiskalSk, eTypFiscal.Webkasa
+            Case eTypFiscal.FiskalProTX, eTypFiscal.FiskalProAndroid
                 Me.SchovajNod(1303, False)
                 Me.SchovajNod(1304, False)
                 Me.SchovajNod(1310, False)
@@ -933,7 +933,7 @@ Public Class ParametreBase
                 Me.SchovajNod(1312, True)
                 Me.SchovajNod(1313, False)
 
-            Case eTypFiscal.Legacy
+            Case eTypFiscal.Emulator
                 Me.SchovajNod(1303, False)
                 Me.SchovajNod(1304, False)
                 Me.SchovajNod(1310, False)
@@ -954,17 +954,17 @@ Public Class ParametreBase
         Select Case Typ
             ' Same rule for terminals: at most one of 1320 and 1321 is visible, and an unlisted
             ' type changes nothing.
-            Case eTypTerminal.Nepouzivam
+            Case eTypTerminal.Nedefinovany
                 '
                 Me.SchovajNod(1320, False)
                 Me.SchovajNod(1321, False)
                 '
-            Case eTypTerminal.iSys
+            Case eTypTerminal.AXA
                 '
                 Me.SchovajNod(1320, True)
                 Me.SchovajNod(1321, False)
                 '
-            Case eTypTerminal.Pax
+            Case eTypTerminal.SonetECR2
                 '
                 Me.SchovajNod(1320, False)
                 Me.SchovajNod(1321, True)

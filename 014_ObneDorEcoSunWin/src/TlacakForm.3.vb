@@ -133,7 +133,7 @@ Partial Public Class TlacakForm
         ' Binds to the user's settings, then the editor starts at Nesmie on every load, whatever
         ' value was bound.
         SpolFun.BindImageComboBoxEditEnum(BImageComboBoxEditEnumDatumuTlace, GetType(eTlacDaumuNaTlacovke), "TlacDatumuNaTlacovke", VlastnyUow.AplikaciaDataEcoSun.Nastavenia.Uzivatel, False)
-        BImageComboBoxEditEnumDatumuTlace.EditValue = eTlacDaumuNaTlacovke.Nesmie
+        BImageComboBoxEditEnumDatumuTlace.EditValue = eTlacDaumuNaTlacovke.Žiadny
 
         BDateEditDatumTlace.EditValue = Date.Now
 

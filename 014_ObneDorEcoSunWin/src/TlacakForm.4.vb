@@ -276,7 +276,7 @@ Partial Public Class TlacakForm
 
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Dim atree As TreeList = CType(sender, TreeList)
-            Dim pt As Point = atree.PointToClient(Control.MousePosition)
+            Dim pt As Point = atree.PointToClient(System.Windows.Forms.Control.MousePosition)
             Dim hi As TreeListHitInfo = atree.CalcHitInfo(pt)
             NodePopup = hi.Node
 
@@ -488,7 +488,7 @@ Partial Public Class TlacakForm
 #Region "Drag and drop"
 
     Private Function GetDragDropEffect(tl As TreeList, dragNode As TreeListNode) As DragDropEffects
-        Dim pt As Point = tl.PointToClient(Control.MousePosition)
+        Dim pt As Point = tl.PointToClient(System.Windows.Forms.Control.MousePosition)
         Dim node As TreeListNode = tl.CalcHitInfo(pt).Node
         ' A move is only allowed when both the dragged node and a target exist and they differ.
         Return If((dragNode Is Nothing OrElse node Is Nothing OrElse dragNode Is node), DragDropEffects.None, DragDropEffects.Move)
@@ -929,7 +929,7 @@ Partial Public Class TlacakForm
 
             ' The editor gets today's date without time, while the user setting and the report get
             ' the current date and time.
-            Case eTlacDaumuNaTlacovke.DnesnýDátum
+            Case eTlacDaumuNaTlacovke.Aktuálny
                 'default funkcie
                 BDateEditDatumTlace.EditValue = Today
                 VlastnyUow.AplikaciaDataEcoSun.Nastavenia.Uzivatel.DatumNaTlacovke = Date.Now
@@ -939,7 +939,7 @@ Partial Public Class TlacakForm
                 objtParametreReport.DatumTlace = Date.Now
 
                 BLayoutControlItemDatumTlace.ContentVisible = False
-            Case eTlacDaumuNaTlacovke.AktualnyDátumNaDátovejBáze
+            Case eTlacDaumuNaTlacovke.Žiadny
                 ' The database date clears the print date everywhere and hides the editor.
                 BDateEditDatumTlace.EditValue = Nothing
                 BLayoutControlItemDatumTlace.ContentVisible = False
@@ -949,7 +949,7 @@ Partial Public Class TlacakForm
 
             ' Choosing a date only shows the editor; the print date is taken from it later, not
             ' here.
-            Case eTlacDaumuNaTlacovke.ZadaťDátum
+            Case eTlacDaumuNaTlacovke.Vlastný
                 BLayoutControlItemDatumTlace.ContentVisible = True
                 BDateEditDatumTlace.Enabled = True
 

@@ -222,7 +222,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public event CustomDrawEventHandler CustomDrawEmptyForeground;
         public event EventHandler<Base.CustomDrawObjectEventArgs> CustomDrawFilterPanel;
         public event ColumnHeaderCustomDrawEventHandler CustomDrawColumnHeader;
-        public event CustomDrawEventHandler CustomDrawGroupRow;
+        public event Base.RowObjectCustomDrawEventHandler CustomDrawGroupRow;
         public event RowClickEventHandler RowClick;
         public event RowCellClickEventHandler RowCellClick;
         public event PopupMenuShowingEventHandler PopupMenuShowing;

@@ -26,6 +26,12 @@ Namespace My.Resources
             End Get
         End Property
 
+        Public ReadOnly Property Pro_uPanelGridFileEcoSun_Mindesaticisiel() As String
+            Get
+                Return ResourceManager.GetString("Pro_uPanelGridFileEcoSun_Mindesaticisiel", resourceCulture)
+            End Get
+        End Property
+
         Public ReadOnly Property Pro_uPanelGridFileEcoSun_ChybaPriZobrazovaniNahladuEFakturyZXMLSuboru() As String
             Get
                 Return ResourceManager.GetString("Pro_uPanelGridFileEcoSun_ChybaPriZobrazovaniNahladuEFakturyZXMLSuboru", resourceCulture)

@@ -32,7 +32,7 @@ Partial Public Class uPanelGridFileSelneRix
             If TypeOf FocusedObject Is tPrilohaRocna Then
                 Return DirectCast(FocusedObject, tPrilohaRocna)
             Else
-                Throw New Exception(My.Resources.Pro_uPanelGridFileSelneRix_NespravnyTypPrilohy)
+                Throw New Exception(Global.ObneDor.EcoSun.Win.My.Resources.Pro_uPanelGridFileEcoSun_NespravnyTypPrilohy)
             End If
         End Get
     End Property
@@ -58,7 +58,7 @@ Partial Public Class uPanelGridFileSelneRix
     ''' <summary>
     ''' objekt pre otvaranie, posielanie mailom, tlac, ...prilohy
     ''' </summary>
-    Public ope As New OtvorPrilohuSelneRix(Me)
+    Public ope As New OtvorPrilohuEcoSun(Me)
     ''' <summary>
     ''' vyraz do FiltraPrilohyCrm po uPanelGridFile.NastavCriteriaPanelu, volne dokumenty len pre prihlaseneho uzivatela
     ''' </summary>
@@ -152,7 +152,7 @@ Partial Public Class uPanelGridFileSelneRix
             ' CriteriaPamPrilohy.
             If BarEditItemRozsah.EditValue = RepositoryItemComboBoxVyber.Items(0) Then
                 lDataSource.FixedFilterCriteria = DevExpress.Data.Filtering.CriteriaOperator.Parse(
-                    $"{NameOf(tSubor.VolnyDokument)}=?", True) And CriteriaPamPrilohy
+                    $"{NameOf(tPriloha.VolnyDokument)}=?", True) And CriteriaPamPrilohy
             Else
                 'defaultne neobmedzujeme na aktualneho uzivatela
                 If oAplikaciaData.ROT.Aplikacia <> eAplikaciaTyp.Crm Then
@@ -220,7 +220,7 @@ Partial Public Class uPanelGridFileSelneRix
 
         ' No existing attachments gives the default first number from resources.
         If l.Count = 0 Then
-            Return My.Resources.Pro_uPanelGridFileSelneRix_Mindesaticisiel
+            Return Global.ObneDor.EcoSun.Win.My.Resources.Pro_uPanelGridFileEcoSun_Mindesaticisiel
         Else
             ' Descending, so l(0) is taken as the highest number.
             l.Sorting.Add(New DevExpress.Xpo.SortProperty("Cislo", DevExpress.Xpo.DB.SortingDirection.Descending))
@@ -231,7 +231,7 @@ Partial Public Class uPanelGridFileSelneRix
                 rtn = Strings.Right($"000{(CInt(CType(l(0), tPriloha).Cislo) + 10).ToString()}", 5)
 
             Catch ex As Exception
-                rtn = My.Resources.Pro_uPanelGridFileSelneRix_Mindesaticisiel
+                rtn = Global.ObneDor.EcoSun.Win.My.Resources.Pro_uPanelGridFileEcoSun_Mindesaticisiel
             End Try
             Return rtn
 
@@ -256,7 +256,7 @@ Partial Public Class uPanelGridFileSelneRix
 
             Dim lPopis2 As String = DirectCast(ParentObject, tPripad).Popis2
             ' Extension keeps its leading dot and is appended straight after Popis2.
-            Dim lExt As String = My.Computer.FileSystem.GetFileInfo(oPriloha.NazovSuboru).Extension
+            Dim lExt As String = Global.ObneDor.EcoSun.Win.My.Computer.FileSystem.GetFileInfo(oPriloha.NazovSuboru).Extension
             Dim lNazovSuborBezExt As String = Path.GetFileNameWithoutExtension(oPriloha.NazovSuboru)
             Dim lMaxLen As Integer = oAplikaciaData.GetMaxPropertySize(GetType(tPriloha), NameOf(tPriloha.NazovSuboru), False)
 
@@ -295,10 +295,10 @@ Partial Public Class uPanelGridFileSelneRix
             GridView.OptionsView.AllowHtmlDrawGroups = True
             If lInfo.Column.FieldName = "Kategoria.Nazov" Then
                 ' An empty group value shows the resource text instead.
-                If lInfo.GroupValueText = String.Empty Then lInfo.GroupText = My.Resources.Pro_uPanelGridFileSelneRix_ColorOrangeRedKategoriaColor Else lInfo.GroupText = "<color=OrangeRed>" & lInfo.GroupValueText & "</color> "
+                If lInfo.GroupValueText = String.Empty Then lInfo.GroupText = Global.ObneDor.EcoSun.Win.My.Resources.Pro_uPanelGridFileEcoSun_ColorOrangeRedKategoriaColor Else lInfo.GroupText = "<color=OrangeRed>" & lInfo.GroupValueText & "</color> "
                 lInfo.GroupText += "<color=LightSteelBlue>" & GridView.GetGroupSummaryText(e.RowHandle) & "</color> "
             ElseIf lInfo.Column.FieldName = "PodKategoria.Nazov" Then
-                If lInfo.GroupValueText = String.Empty Then lInfo.GroupText = My.Resources.Pro_uPanelGridFileSelneRix_ColorLightGreenPodkategoriaColor Else lInfo.GroupText = "<color=LightGreen>" & lInfo.GroupValueText & "</color> "
+                If lInfo.GroupValueText = String.Empty Then lInfo.GroupText = Global.ObneDor.EcoSun.Win.My.Resources.Pro_uPanelGridFileEcoSun_ColorLightGreenPodkategoriaColor Else lInfo.GroupText = "<color=LightGreen>" & lInfo.GroupValueText & "</color> "
                 lInfo.GroupText += "<color=LightSteelBlue>" & GridView.GetGroupSummaryText(e.RowHandle) & "</color> "
             End If
         End If
@@ -323,7 +323,7 @@ Partial Public Class uPanelGridFileSelneRix
                 Exit Sub
             End If
 
-            Dim lArgs As ValueTuple(Of Boolean, String) = ZobrazNahladXML(ADE, EditObjektPrilohaRocna)
+            Dim lArgs As ValueTuple(Of Boolean, String) = EFakturaNahlad.ZobrazNahladXML(ADE, EditObjektPrilohaRocna)
 
             ' A non-empty message means the preview was refused; it is shown to the user.
             If ExtensionsString.IsNotEmpty(lArgs.Item2) Then
@@ -332,7 +332,7 @@ Partial Public Class uPanelGridFileSelneRix
 
         Catch ex As Exception
             GlobalDataError.WriteErrorLog(ex, oAplikaciaData)
-            Info.Vystraha(My.Resources.Pro_uPanelGridFileSelneRix_ChybaPriZobrazovaniNahladuEFakturyZXMLSuboru)
+            Info.Vystraha(Global.ObneDor.EcoSun.Win.My.Resources.Pro_uPanelGridFileEcoSun_ChybaPriZobrazovaniNahladuEFakturyZXMLSuboru)
         End Try
     End Sub
 
