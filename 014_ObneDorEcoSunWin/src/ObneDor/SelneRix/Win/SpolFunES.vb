@@ -17,7 +17,7 @@ Partial Public Module SpolFunES
         Dim i As Integer = 0
         ' When both flags are set, matching by VS wins. With neither set, items are still
         ' processed with BezParovania.
-        Dim eCoParovat As eSaldoParovanieZhoda = If(ParovatAkZhodaVsCiastka, eSaldoParovanieZhoda.ParovatAkZhodaVsCiastka, If(ParovatAkZhodaIdOrgCiastka, eSaldoParovanieZhoda.ParovatAkZhodaIdOrgCiastka, eSaldoParovanieZhoda.BezParovania))
+        Dim eCoParovat As eSaldoParovanieZhoda = If(ParovatAkZhodaVsCiastka, eSaldoParovanieZhoda.VsCiastka, If(ParovatAkZhodaIdOrgCiastka, eSaldoParovanieZhoda.IdOrgCiastka, eSaldoParovanieZhoda.Žiadna))
 
         For Each polozka As tBankovyDokladPol In doklad.Polozky
             ' Counted before the skips, so the progress position is the item's index in the
@@ -37,7 +37,7 @@ Partial Public Module SpolFunES
             End If
 
             ' pre ParovatAkZhodaIdOrgCiastka se prekoci zaznamy bez vyplnenej Organizacie
-            If eCoParovat = eSaldoParovanieZhoda.ParovatAkZhodaIdOrgCiastka AndAlso polozka.Organizacia IsNot Nothing AndAlso polozka.Organizacia.IdOrganizacie.IsEmpty Then
+            If eCoParovat = eSaldoParovanieZhoda.IdOrgCiastka AndAlso polozka.Organizacia IsNot Nothing AndAlso polozka.Organizacia.IdOrganizacie.IsEmpty Then
                 Continue For
 
             End If
@@ -54,7 +54,7 @@ Partial Public Module SpolFunES
 
     Public Sub AutomatickeParovaniePlatiebJU(oAplikaciaWin As AplikaciaWin, doklad As tPenaznyDennikDoklad, ParovatAkZhodaVsCiastka As Boolean, Optional ParovatAkZhodaIdOrgCiastka As Boolean = False)
         Fw.Win.AplikaciaWin.AktualizujProgress("Hromadné párovanie platieb", String.Empty, doklad.Polozky.Count.ToString, -1, False, False)
-        Dim eCoParovat As eSaldoParovanieZhoda = If(ParovatAkZhodaVsCiastka, eSaldoParovanieZhoda.ParovatAkZhodaVsCiastka, If(ParovatAkZhodaIdOrgCiastka, eSaldoParovanieZhoda.ParovatAkZhodaIdOrgCiastka, eSaldoParovanieZhoda.BezParovania))
+        Dim eCoParovat As eSaldoParovanieZhoda = If(ParovatAkZhodaVsCiastka, eSaldoParovanieZhoda.VsCiastka, If(ParovatAkZhodaIdOrgCiastka, eSaldoParovanieZhoda.IdOrgCiastka, eSaldoParovanieZhoda.Žiadna))
         Dim NespParovane As List(Of String)
 
         ' Finally closes the progress even when pairing throws. The exception then propagates and
@@ -123,9 +123,9 @@ Partial Public Module SpolFunES
 
         ' Only AkUserChce asks the user. Ano is always yes, and any other value is no without a
         ' question.
-        If MozeRobitDalsiuUlohu = eRobitDalsiuUlohu.AkUserChce Then
+        If MozeRobitDalsiuUlohu = eRobitDalsiuUlohu.Otázka Then
             lRobitDalsiuUlohu = Fw.Win.Info.Yn(otazka)
-        ElseIf MozeRobitDalsiuUlohu = eRobitDalsiuUlohu.Ano Then
+        ElseIf MozeRobitDalsiuUlohu = eRobitDalsiuUlohu.Áno Then
             lRobitDalsiuUlohu = True
 
         Else
