@@ -266,7 +266,7 @@ Partial Public Module SpolFunES
                 ' Recipients are the partner's mail numbers flagged for invoices. The
                 ' partner's single Mail is used only when there are none. A missing partner
                 ' also counts as a missing address.
-                Dim toEmails As String() = doklad.Organizacia?.ZoznamCisel(eTypCisla.MailCislo).Cast(Of tKomunikacneCislo).Where(Function(x) x.MailFaktury).Select(Function(x) x.Cislo).ToArray
+                Dim toEmails As String() = doklad.Organizacia?.ZoznamCisel(eTypCisla.Mail).Cast(Of tKomunikacneCislo).Where(Function(x) x.MailFaktury).Select(Function(x) x.Cislo).ToArray
                 ' Toto je iba dalsi prev kvoli potencialnej migracii je to potom jedno komunikacne cislo
                 If toEmails Is Nothing OrElse toEmails.Count <= 0 Then
                     If doklad.Organizacia?.Mail IsNot Nothing Then

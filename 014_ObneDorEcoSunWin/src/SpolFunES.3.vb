@@ -237,7 +237,7 @@ Partial Public Module SpolFunES
         Dim cenyBezDPH As String = "bez"
         ' The warning names which prices were kept: gross prices when VAT is calculated from
         ' prices including it, net prices otherwise.
-        If Doklad.DphVypocet = eDphVypocet.CeneVratane Then
+        If Doklad.DphVypocet = eDphVypocet.Zhora Then
             cenyBezDPH = "s"
         End If
         Info.Vystraha($"Objednávka {Objednavka.CisloOBJ} z {Objednavka.Datum:d.M.yyyy} obsahuje položky s 20% alebo 10% sadzbou DPH.",

@@ -321,9 +321,9 @@ Partial Public Module SpolFunES
                 Case eTypPripadu.Obchod : Return New EditPripadObchod(EDP)
                 Case eTypPripadu.Servis : Return New EditPripadServis(EDP)
                 Case eTypPripadu.Projekt : Return New EditPripadProjekt(EDP)
-                Case eTypPripadu.Schvalovanie : Return New EditPripadSchvalovanie(EDP)
-                Case eTypPripadu.Zakazka : Return New EditPripadZakazka(EDP)
-                Case eTypPripadu.Reklamacia : Return New EditPripadReklamacia(EDP)
+                Case eTypPripadu.Schvaľovanie : Return New EditPripadSchvalovanie(EDP)
+                Case eTypPripadu.Zákazka : Return New EditPripadZakazka(EDP)
+                Case eTypPripadu.Reklamácia : Return New EditPripadReklamacia(EDP)
             End Select
         End If
         Return New EditProjekt(EDP)
@@ -347,9 +347,9 @@ Partial Public Module SpolFunES
             Case eTypPripadu.Obchod : lType = GetType(EditPripadObchod)
             Case eTypPripadu.Servis : lType = GetType(EditPripadServis)
             Case eTypPripadu.Projekt : lType = GetType(EditPripadProjekt)
-            Case eTypPripadu.Schvalovanie : lType = GetType(EditPripadSchvalovanie)
-            Case eTypPripadu.Zakazka : lType = GetType(EditPripadZakazka)
-            Case eTypPripadu.Reklamacia : lType = GetType(EditPripadReklamacia)
+            Case eTypPripadu.Schvaľovanie : lType = GetType(EditPripadSchvalovanie)
+            Case eTypPripadu.Zákazka : lType = GetType(EditPripadZakazka)
+            Case eTypPripadu.Reklamácia : lType = GetType(EditPripadReklamacia)
         End Select
         Return lType
     End Function

@@ -317,7 +317,7 @@ Partial Public Module SpolFunES
         ' belongs to an approval-request case.
         If AppWin.AplikaciaData.DajViditelnost("CrmModulySchvalovanie") Then
             If lEditUloha.Pripad IsNot Nothing Then
-                If lEditUloha.Pripad.Typ = eTypPripadu.ZadostSchvalenie Then
+                If lEditUloha.Pripad.Typ = eTypPripadu.Schvaľovanie Then
                     lGridFilePrilohy.uPanelGridFileDokumenty.BarCheckItemZobrazitSuvisiace.Checked = True
                 End If
             End If

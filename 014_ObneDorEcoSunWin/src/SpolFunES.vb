@@ -466,15 +466,15 @@ Partial Public Module SpolFunES
 													' unchanged.
 													Select Case formDokl
 														Case "Hotovosť"
-															dbh.FormaUhrady = eFormaUhrady.Hotovost
+															dbh.FormaUhrady = eFormaUhrady.HOT
 														Case "Zápočet"
-															dbh.FormaUhrady = eFormaUhrady.Zapocet
+															dbh.FormaUhrady = eFormaUhrady.ZAP
 														Case "Platobná karta"
-															dbh.FormaUhrady = eFormaUhrady.PlatKarta
+															dbh.FormaUhrady = eFormaUhrady.PlatobnaKarta
 														Case "Dobierka"
-															dbh.FormaUhrady = eFormaUhrady.Dobierka
+															dbh.FormaUhrady = eFormaUhrady.DOB
 														Case "Prevodný príkaz"
-															dbh.FormaUhrady = eFormaUhrady.Prevod
+															dbh.FormaUhrady = eFormaUhrady.PP
 													End Select
 
 												End If
@@ -524,13 +524,13 @@ Partial Public Module SpolFunES
 															End If
 															Dim novUhr As New tSaldoPol(uowDoklad)
 															novUhr.ManualneZadane = True
-															novUhr.Typ = eSaldoPolTyp.Uhrada
+															novUhr.Typ = eSaldoPolTyp.Úhrada
 															novUhr.Saldo = dbh.Saldo
 															novUhr.Datum = uhradaDatum.Value.Date
 															novUhr.RokZdroja = app.ROT.AppRok.Rok
 															novUhr.Tabulka = String.Empty
 															novUhr.CisloDokladu = dbh.Saldo.CisloDokladu
-															novUhr.FormaUhrady = eFormaUhrady.IneFixne
+															novUhr.FormaUhrady = eFormaUhrady.Iná
 															novUhr.Poznamka = $"EcoSunOnline: {CStr(uhrada("sposobUhrady"))}"
 															Dim uhradaZapocetId As String = CStr(uhrada("zapocetId"))
 															If Not String.IsNullOrWhiteSpace(uhradaZapocetId) Then

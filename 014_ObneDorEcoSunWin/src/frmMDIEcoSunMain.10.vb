@@ -262,7 +262,7 @@ Partial Public Class frmMDIEcoSunMain
 #End Region
 
 
-    Public Overrides Sub SpustEditOknoEditObj(ByVal leditObjekt As Object, ByVal Editokno1 As Type, ByVal lAplikaciaWin As AplikaciaWin, ByVal lOPomocnyObjekt As Object, ByVal lEditModOprava As EditMod, ByVal leditObjekttype As Type, Optional ByRef navratobject As XPObjectObneDor = Nothing, Optional ByVal pomparam As String = "", Optional ByVal lFormParam As FormParam = Nothing, Optional lEditFormType As Type = Nothing, Optional lParentPanel As uPanelGrid = Nothing, Optional ByVal in_commit As Boolean = True)
+    Public Overrides Sub SpustEditOknoEditObj(ByVal leditObjekt As Object, Optional ByVal Editokno1 As Type = Nothing, Optional ByVal lAplikaciaWin As AplikaciaWin = Nothing, Optional ByVal lOPomocnyObjekt As Object = Nothing, Optional ByVal lEditModOprava As EditMod = EditMod.CHILD_EDIT, Optional ByVal leditObjekttype As Type = Nothing, Optional ByRef navratobject As XPObjectObneDor = Nothing, Optional ByVal pomparam As String = "", Optional ByVal lFormParam As FormParam = Nothing, Optional lEditFormType As Type = Nothing, Optional lParentPanel As uPanelGrid = Nothing, Optional ByVal in_commit As Boolean = True)
         MyBase.SpustEditOknoEditObj(leditObjekt, Editokno1, lAplikaciaWin, lOPomocnyObjekt, lEditModOprava, leditObjekttype, navratobject, pomparam, lFormParam, lEditFormType, lParentPanel, in_commit)
     End Sub
 
