@@ -99,7 +99,7 @@ Partial Public Module SpolFunES
                 LookUp.UpdateWhere(CriteriaOperator.Parse("Organizacia.Oid=?", LookUpOrg.EditValue))
                 ' The null-conditional gives Nothing when no object is selected, and such a
                 ' selection is left as it is.
-                Dim dataRow = LookUp.EditValueObject?.Organizacia
+                Dim dataRow = CObj(LookUp.EditValueObject)?.Organizacia
                 If MaHodnotu(LookUp.EditValue) AndAlso Not IsNothing(dataRow) AndAlso Not IsDBNull(dataRow) AndAlso dataRow.Oid <> LookUpOrg.EditValue Then
                     LookUp.EditValue = Nothing
                 End If
@@ -127,7 +127,7 @@ Partial Public Module SpolFunES
                 ' EditValue of the case lookup is the case key and is used directly as the Oid
                 ' parameter.
                 LookUp.UpdateWhere(CriteriaOperator.Parse("Pripad.Oid=?", LookUpPripad.EditValue))
-                Dim dataRow = LookUp.EditValueObject?.Pripad
+                Dim dataRow = CObj(LookUp.EditValueObject)?.Pripad
                 If MaHodnotu(LookUp.EditValue) AndAlso Not IsNothing(dataRow) AndAlso Not IsDBNull(dataRow) AndAlso dataRow.Oid <> LookUpPripad.EditValue Then
                     LookUp.EditValue = Nothing
                 End If

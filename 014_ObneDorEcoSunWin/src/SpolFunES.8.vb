@@ -24,7 +24,7 @@ Partial Module SpolFunES
             ' those with a non-empty VS_OBJ.
             Dim objednavkyNaKontrolu = New XPQuery(Of tDokladODPFV)(uow).
                 Where(Function(o) o.LogDatumZmeny > datumPoslednejSynchronizacie AndAlso
-                                  o.Zdroj = EnumWebObchodZdroj.ClickEshop AndAlso
+                                  o.Zdroj = eZdrojOBJD.ClickEshop AndAlso
                                   o.VS_OBJ IsNot Nothing AndAlso
                                   o.VS_OBJ <> "").
                 Select(Function(o) o).ToList()
