@@ -64,3 +64,12 @@ namespace DevExpress.XtraGrid.Views.Base
 {
     public delegate void RowObjectCustomDrawEventHandler(object sender, RowObjectCustomDrawEventArgs e);
 }
+
+namespace DevExpress.XtraBars.Alerter
+{
+    public partial class AlertInfo
+    {
+        // Caption, text, the text shown while the mouse is over the alert, image (frmMDIEcoSunMain's message alerts).
+        public AlertInfo(string caption, string text, string hotTrackedText, System.Drawing.Image image) : this(caption, text, image) { HotTrackedText = hotTrackedText; }
+    }
+}
