@@ -334,7 +334,7 @@ Partial Public Module SpolFunES
             IO.File.Delete(lCestaSuboru)
         End If
 
-        MostikyWinSelnerix.Instance.MostikFenrevel.SpustiTlacak(panel.oAplikaciaWin, idTlacovky, panel, param, eAplikaciaTyp.Oasis)
+        MostikyWinEcosun.Instance.MostikFenrevel.SpustiTlacak(panel.oAplikaciaWin, idTlacovky, panel, param, eAplikaciaTyp.Oasis)
 
         Dim ZaciatokCakania = Now
         Dim CakajMin As TimeSpan = TimeSpan.FromMinutes(1)
