@@ -222,11 +222,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public event CustomDrawEventHandler CustomDrawEmptyForeground;
         public event EventHandler<Base.CustomDrawObjectEventArgs> CustomDrawFilterPanel;
         public event ColumnHeaderCustomDrawEventHandler CustomDrawColumnHeader;
-<<<<<<< HEAD
         public event DevExpress.XtraGrid.Views.Base.RowObjectCustomDrawEventHandler CustomDrawGroupRow;
-=======
-        public event Base.RowObjectCustomDrawEventHandler CustomDrawGroupRow;
->>>>>>> s6-central
         public event RowClickEventHandler RowClick;
         public event RowCellClickEventHandler RowCellClick;
         public event PopupMenuShowingEventHandler PopupMenuShowing;

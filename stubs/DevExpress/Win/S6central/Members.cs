@@ -1,5 +1,5 @@
 // Stands in for DevExpress members that 014's central classes (ParametreBase, uPanelGridFileSelneRix, TlacakForm) use:
-// TreeList header filter button mode, TreeList drag-and-drop options and drag image event, grid group-row info/text.
+// TreeList header filter button mode, TreeList drag-and-drop options and drag image event (the grid group-row members are in S6upanel2/GroupRows.cs).
 using System;
 using System.Linq;
 
@@ -31,38 +31,6 @@ namespace DevExpress.XtraTreeList
         public event CalcNodeDragImageIndexEventHandler CalcNodeDragImageIndex;
         protected virtual void OnCalcNodeDragImageIndex(CalcNodeDragImageIndexEventArgs e) => CalcNodeDragImageIndex?.Invoke(this, e);
     }
-}
-
-namespace DevExpress.XtraGrid.Views.Grid
-{
-    public enum GroupDrawMode { Default, Standard, Office2003, Office }
-    public partial class GridOptionsView
-    {
-        public bool ShowGroupPanelColumnsAsSingleRow { get; set; }
-        public GroupDrawMode GroupDrawMode { get; set; }
-    }
-    public partial class GridView
-    {
-        // The summary text of a group row: the group's row count, as the grid shows it by default.
-        public string GetGroupSummaryText(int rowHandle) => "(" + GetChildRowCount(rowHandle) + ")";
-    }
-}
-
-namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
-{
-    public partial class GridRowInfo : Utils.Drawing.ObjectInfoArgs { }
-    public partial class GridGroupRowInfo : GridRowInfo
-    {
-        public Columns.GridColumn Column { get; set; }
-        public string GroupText { get; set; } = "";
-        public string GroupValueText { get; set; } = "";
-        public object EditValue { get; set; }
-    }
-}
-
-namespace DevExpress.XtraGrid.Views.Base
-{
-    public delegate void RowObjectCustomDrawEventHandler(object sender, RowObjectCustomDrawEventArgs e);
 }
 
 namespace DevExpress.XtraBars.Alerter
