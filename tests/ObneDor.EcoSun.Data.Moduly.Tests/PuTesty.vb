@@ -15,7 +15,8 @@ Public Class PuTesty
     End Sub
 
     Private Shared Function Ucet(uow As UnitOfWorkEcoSun, cislo As String, typ As eTypUctu, Optional saldo As Boolean = False) As tUcetAnalytika
-        Dim u = uow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse("Ucet = ?", cislo))
+        ' InTransaction: an account made earlier in the same unit of work (not yet committed) is found too.
+        Dim u = CType(uow.FindObject(PersistentCriteriaEvaluationBehavior.InTransaction, GetType(tUcetAnalytika), CriteriaOperator.Parse("Ucet = ?", cislo)), tUcetAnalytika)
         If u Is Nothing Then u = New tUcetAnalytika(uow) With {.Ucet = cislo, .Nazov = "Účet " & cislo, .Typ = typ, .Saldo = saldo}
         Return u
     End Function
