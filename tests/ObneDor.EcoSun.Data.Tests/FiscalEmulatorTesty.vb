@@ -26,7 +26,9 @@ Public Class FiscalEmulatorTesty
             Dim pocitac As New tPocitac(uow) With {.PocitacID = Systemove.VratPocitacID(), .Nazov = "Pokladňa"}
             Dim pokladna As New tFiskalPokladna(uow) With {.Typ = FiscalEcoSun.eTypFiscal.Emulator, .Pocitac = pocitac, .Aktivna = True,
                 .DKP = "E-812345678900042", .SN = "DEMO-001"}
+            Dim firma As New tOrganizacia(uow) With {.Nazov = "Predajňa s.r.o.", .ICO = "35757442", .DIC = "2020202020"}
             uow.CommitChanges()
+            p.App.Nastavenia.Global.VlastnaOrganizacia = p.App.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
         End Using
 
         Using fiscal As New FiscalEcoSun
@@ -35,7 +37,7 @@ Public Class FiscalEmulatorTesty
             Assert.True(fiscal.ParagonVytvorit())
             Assert.True(fiscal.ParagonPolozkaPridat("1", "Chlieb", 2, 1.5, "A"c, "ks", ""))
             Assert.True(fiscal.ParagonPolozkaPridat("2", "Mlieko", 3, 0.99, "B"c, "ks", ""))
-            Assert.True(fiscal.ParagonPolozkaPridatZlava("3", "Zľava", 1, -0.47, "A"c, "", ""))
+            Assert.True(fiscal.ParagonPolozkaPridatZlava("3", "Zľava", 1, 0.47, "A"c, "", ""))
             fiscal.ParagonPlatidlaInicializacia(5.5D)
             Assert.True(fiscal.ParagonPlatidlaPridatHotovost(2.5D))
             Assert.True(fiscal.ParagonPlatidlaPridatKarta(3D))
@@ -47,7 +49,12 @@ Public Class FiscalEmulatorTesty
         Assert.Contains("Chlieb", text)
         Assert.Contains("Mlieko", text)
         Assert.Contains("Zľava", text)
-        Assert.Contains("5,50", text)
+        ' Drivers take a discount as a positive amount and subtract it: rate A 3.00 - 0.47, rate B 2.97, in all 5.50.
+        Assert.Matches("A 23% +\S+ +\S+ +" & 2.53D.ToString("N2"), text)
+        Assert.Matches("B  5% +\S+ +\S+ +" & 2.97D.ToString("N2"), text)
+        Assert.Matches("SPOLU +" & 5.5D.ToString("N2") & " €", text)
+        Assert.Matches("HOTOVOST +" & 2.5D.ToString("N2"), text)
+        Assert.Matches("KARTA +" & 3D.ToString("N2"), text)
         Assert.True(File.Exists(Path.Combine(adresar, "pokladna.dat")))
     End Sub
 End Class
