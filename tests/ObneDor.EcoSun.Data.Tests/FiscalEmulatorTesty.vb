@@ -1,8 +1,8 @@
 ''' <summary>
-''' FiscalEcoSun on the emulator (040), as the sale screen drives it: Start for this computer's register (tFiskalPokladna of
-''' type Emulator, the SHOP settings naming the emulator and its directory), then a receipt of several items with a
-''' discount, paid partly in cash and partly by card. The emulator writes the receipt as text under the configured
-''' directory (Printer\yyyy\MM\dd\) and keeps its counters in pokladna.dat.
+''' FiscalEcoSun on the emulator (040), as the sale and cash-desk screens drive it: Start for this computer's register
+''' (tFiskalPokladna of type Emulator, the SHOP settings naming the emulator and its directory), then the receipt calls.
+''' The emulator writes receipts as text under the configured directory (Printer\yyyy\MM\dd\), closures as
+''' Printer\yyyy\DU_nnnn.txt, and keeps its counters in pokladna.dat. Each test has its own emulator directory.
 ''' </summary>
 Public Class FiscalEmulatorTesty
     Implements IClassFixture(Of T041bProstredie)
@@ -13,35 +13,49 @@ Public Class FiscalEmulatorTesty
         p = prostredie
     End Sub
 
-    <Fact>
-    Public Sub BlocekSoZlavouHotovostouAKartou()
-        Dim adresar = Path.Combine(p.Adresar, "Emulator")
+    Private Function Spusti(adresar As String) As FiscalEcoSun
         Dim shop = p.App.Nastavenia.PocitacShop
         shop.FiscalTyp = FiscalEcoSun.eTypFiscal.Emulator
         shop.EmulatorCesta = adresar
         shop.EmulatorTlaciaren = "Bločková tlačiareň"
         shop.EmulatorRezim = FiscalEcoSun.eEmulatorRezim.SK
         shop.EmulatorKodPokladne = "88812345678900042"
-        Using uow As New UnitOfWorkEcoSun(p.App)
-            Dim pocitac As New tPocitac(uow) With {.PocitacID = Systemove.VratPocitacID(), .Nazov = "Pokladňa"}
-            Dim pokladna As New tFiskalPokladna(uow) With {.Typ = FiscalEcoSun.eTypFiscal.Emulator, .Pocitac = pocitac, .Aktivna = True,
-                .DKP = "E-812345678900042", .SN = "DEMO-001"}
-            Dim firma As New tOrganizacia(uow) With {.Nazov = "Predajňa s.r.o.", .ICO = "35757442", .DIC = "2020202020"}
-            uow.CommitChanges()
-            p.App.Nastavenia.Global.VlastnaOrganizacia = p.App.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
-        End Using
+        If FiscalEcoSun.VratAktualnaFiskalPokladna(p.App) Is Nothing Then
+            Using uow As New UnitOfWorkEcoSun(p.App)
+                Dim pocitac As New tPocitac(uow) With {.PocitacID = Systemove.VratPocitacID(), .Nazov = "Pokladňa"}
+                ' A register left open (no ostry.fm in its directory) prints its code as E- and the code's last 15 digits.
+                Dim pokladna As New tFiskalPokladna(uow) With {.Typ = FiscalEcoSun.eTypFiscal.Emulator, .Pocitac = pocitac, .Aktivna = True,
+                    .DKP = "E-812345678900042", .SN = "DEMO-001"}
+                Dim firma As New tOrganizacia(uow) With {.Nazov = "Predajňa s.r.o.", .ICO = "35757442", .DIC = "2020202020"}
+                uow.CommitChanges()
+                p.App.Nastavenia.Global.VlastnaOrganizacia = p.App.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
+            End Using
+        End If
+        Dim fiscal As New FiscalEcoSun
+        Dim chyba As String = ""
+        Assert.True(fiscal.Start(p.App, False, chyba), chyba)
+        ' The emulator answers a refused document with a message box; the test reads the refusal from the call instead.
+        ObneDor.FiscalModul.Emulator.Extensions.Validacia.ZobrazMessageBox = False
+        Return fiscal
+    End Function
 
-        Using fiscal As New FiscalEcoSun
-            Dim chyba As String = ""
-            Assert.True(fiscal.Start(p.App, False, chyba), chyba)
-            Assert.True(fiscal.ParagonVytvorit())
-            Assert.True(fiscal.ParagonPolozkaPridat("1", "Chlieb", 2, 1.5, "A"c, "ks", ""))
-            Assert.True(fiscal.ParagonPolozkaPridat("2", "Mlieko", 3, 0.99, "B"c, "ks", ""))
-            Assert.True(fiscal.ParagonPolozkaPridatZlava("3", "Zľava", 1, 0.47, "A"c, "", ""))
-            fiscal.ParagonPlatidlaInicializacia(5.5D)
-            Assert.True(fiscal.ParagonPlatidlaPridatHotovost(2.5D))
-            Assert.True(fiscal.ParagonPlatidlaPridatKarta(3D))
-            Assert.True(fiscal.ParagonUzatvorit(Nothing, "Hlavička", "Ďakujeme", "Predavač 1", 0, "", 0, Now, "", Now, 0D))
+    Private Shared Sub Blocek(fiscal As FiscalEcoSun)
+        Assert.True(fiscal.ParagonVytvorit())
+        Assert.True(fiscal.ParagonPolozkaPridat("1", "Chlieb", 2, 1.5, "A"c, "ks", ""))
+        Assert.True(fiscal.ParagonPolozkaPridat("2", "Mlieko", 3, 0.99, "B"c, "ks", ""))
+        ' Drivers take a discount as a positive amount and subtract it.
+        Assert.True(fiscal.ParagonPolozkaPridatZlava("3", "Zľava", 1, 0.47, "A"c, "", ""))
+        fiscal.ParagonPlatidlaInicializacia(5.5D)
+        Assert.True(fiscal.ParagonPlatidlaPridatHotovost(2.5D))
+        Assert.True(fiscal.ParagonPlatidlaPridatKarta(3D))
+        Assert.True(fiscal.ParagonUzatvorit(Nothing, "Hlavička", "Ďakujeme", "Predavač 1", 0, "", 0, Now, "", Now, 0D))
+    End Sub
+
+    <Fact>
+    Public Sub BlocekSoZlavouHotovostouAKartou()
+        Dim adresar = Path.Combine(p.Adresar, "EmulatorBlocek")
+        Using fiscal = Spusti(adresar)
+            Blocek(fiscal)
         End Using
 
         Dim subor = Assert.Single(Directory.GetFiles(Path.Combine(adresar, "Printer", Now.ToString("yyyy"), Now.ToString("MM"), Now.ToString("dd"))))
@@ -49,12 +63,38 @@ Public Class FiscalEmulatorTesty
         Assert.Contains("Chlieb", text)
         Assert.Contains("Mlieko", text)
         Assert.Contains("Zľava", text)
-        ' Drivers take a discount as a positive amount and subtract it: rate A 3.00 - 0.47, rate B 2.97, in all 5.50.
+        ' Rate A 3.00 - 0.47, rate B 2.97, in all 5.50.
         Assert.Matches("A 23% +\S+ +\S+ +" & 2.53D.ToString("N2"), text)
         Assert.Matches("B  5% +\S+ +\S+ +" & 2.97D.ToString("N2"), text)
         Assert.Matches("SPOLU +" & 5.5D.ToString("N2") & " €", text)
         Assert.Matches("HOTOVOST +" & 2.5D.ToString("N2"), text)
         Assert.Matches("KARTA +" & 3D.ToString("N2"), text)
         Assert.True(File.Exists(Path.Combine(adresar, "pokladna.dat")))
+    End Sub
+
+    <Fact>
+    Public Sub OdmietnutyBlocekAUzavierkyXaZ()
+        Dim adresar = Path.Combine(p.Adresar, "EmulatorUzavierky")
+        Using fiscal = Spusti(adresar)
+            ' A receipt without items is refused: the call answers False and nothing is written.
+            Assert.True(fiscal.ParagonVytvorit())
+            Assert.False(fiscal.ParagonUzatvorit(Nothing, "Hlavička", "", "Predavač 1", 0, "", 0, Now, "", Now, 0D))
+            Assert.False(Directory.Exists(Path.Combine(adresar, "Printer", Now.ToString("yyyy"), Now.ToString("MM"))))
+
+            Blocek(fiscal)
+            Assert.Equal(5.5, fiscal.TotalZaDenPredaj(), 2)
+
+            Dim du = Path.Combine(adresar, "Printer", Now.ToString("yyyy"), "DU_0001.txt")
+            ' X closure: the day's figures are printed and kept.
+            Assert.True(fiscal.UzavierkaDennaPriebezna(""))
+            Assert.Matches("Obrat +1 +" & 5.5D.ToString("N2"), File.ReadAllText(du))
+            Assert.Equal(5.5, fiscal.TotalZaDenPredaj(), 2)
+
+            ' Z closure: printed, then the day starts again from zero under the next closure number.
+            Assert.True(fiscal.UzavierkaDenna(""))
+            Assert.Matches("Obrat +1 +" & 5.5D.ToString("N2"), File.ReadAllText(du))
+            Assert.Equal(0, fiscal.TotalZaDenPredaj(), 2)
+            Assert.Equal(2, fiscal.Paragon_CisloDU())
+        End Using
     End Sub
 End Class

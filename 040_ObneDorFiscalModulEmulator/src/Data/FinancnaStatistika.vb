@@ -43,7 +43,7 @@ Public Class FinancnaStatistika
 
     ''' <summary>Counts a document: an invoice payment or a sale, and its cash.</summary>
     Public Sub Pridaj(aDoklad As PokladnicnyDoklad)
-        Dim lSuma As Decimal = aDoklad.Polozky.Sum(Function(p) p.Cena)
+        Dim lSuma As Decimal = aDoklad.Polozky.Sum(Function(p) p.CenaSumar)
         If aDoklad.TypDokladu.JeToFaktura Then
             UhradaFaktur.Pridaj(lSuma, 1)
         Else
