@@ -39,6 +39,7 @@ Public Class FiscalEmulatorTesty
         Return fiscal
     End Function
 
+    ''' <summary>The calls of the sale screens: receipt, items with their VAT letters, a discount, the tenders, close.</summary>
     Private Shared Sub Blocek(fiscal As FiscalEcoSun)
         Assert.True(fiscal.ParagonVytvorit())
         Assert.True(fiscal.ParagonPolozkaPridat("1", "Chlieb", 2, 1.5, "A"c, "ks", ""))
@@ -48,7 +49,9 @@ Public Class FiscalEmulatorTesty
         fiscal.ParagonPlatidlaInicializacia(5.5D)
         Assert.True(fiscal.ParagonPlatidlaPridatHotovost(2.5D))
         Assert.True(fiscal.ParagonPlatidlaPridatKarta(3D))
-        Assert.True(fiscal.ParagonUzatvorit(Nothing, "Hlavička", "Ďakujeme", "Predavač 1", 0, "", 0, Now, "", Now, 0D))
+        Assert.Equal(5.5, fiscal.Paragon_SumaCelkom(), 2)
+        ' Closed as the sale screens close it (002 ShopPredajMini.BlocekTlac): the total as the amount paid.
+        Assert.True(fiscal.ParagonUzatvorit(Nothing, "Hlavička", "Ďakujeme", "Predavač 1", fiscal.Paragon_SumaCelkom(), "Zaplatené", 0, Nothing, String.Empty, Nothing, 0))
     End Sub
 
     <Fact>
