@@ -86,11 +86,17 @@ Public Class FiscalEmulatorTesty
 
             Blocek(fiscal)
             Assert.Equal(5.5, fiscal.TotalZaDenPredaj(), 2)
+            ' Cash in and out: the drawer holds the receipt's 2.50 in cash, plus 10.00, less 4.00.
+            Assert.True(fiscal.ZasuvkaVklad(10, "Vklad"))
+            Assert.True(fiscal.ZasuvkaVyber(4, "Výber"))
+            Assert.Equal(10, fiscal.TotalZaDenVklad(), 2)
+            Assert.Equal(4, fiscal.TotalZaDenVyber(), 2)
 
             Dim du = Path.Combine(adresar, "Printer", Now.ToString("yyyy"), "DU_0001.txt")
             ' X closure: the day's figures are printed and kept.
             Assert.True(fiscal.UzavierkaDennaPriebezna(""))
             Assert.Matches("Obrat +1 +" & 5.5D.ToString("N2"), File.ReadAllText(du))
+            Assert.Matches("Koncový zostatok CHDÚ +" & 8.5D.ToString("N2"), File.ReadAllText(du))
             Assert.Equal(5.5, fiscal.TotalZaDenPredaj(), 2)
 
             ' Z closure: printed, then the day starts again from zero under the next closure number.
