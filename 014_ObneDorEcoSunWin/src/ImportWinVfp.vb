@@ -231,7 +231,7 @@ Public Class ImportWinVfp
                 ' If the user answers No, the button is marked Nacitany and no import instance
                 ' is created.
                 If Not Info.Yn("Vlastná firma už existuje, chcete ju aktualizovať z VFP (Instal.dbf)?") Then
-                    SetButtonStatus(eImportVfpStav.Nacitany, LogovySubor)
+                    SetButtonStatus(eImportVfpStav.OK, LogovySubor)
                     Return
                 End If
             End If

@@ -48,7 +48,7 @@ Public Class NacitanieKurzListkalite
             ' The delegate is assigned again on every start because completion and close clear it.
             ZobrazovacInvoke = AddressOf Me.Priebeh_Nacitanie
             Me.lReadKLFromECB = New ReadKLFromECB
-            lReadKLFromECB.StartAsyncOperation(ReadKLFromECB.eRozsahStiahnutiaECB.ECBNacitajKurzListkaCurrent, False, Now.Year, AplikaciaWin.AplikaciaData)
+            lReadKLFromECB.StartAsyncOperation(ReadKLFromECB.eRozsahStiahnutiaECB.Den1, False, Now.Year, AplikaciaWin.AplikaciaData)
             skonci = True
         Else
             ' Koniec is set before ZavrietFormular disposes and clears the reader.

@@ -12,7 +12,7 @@ Public Class PoslatSms
     ''' <summary>
     ''' Instancia pre komunikaciu s IP telefonnou ustednou
     ''' </summary>
-    Private ReadOnly TeleSpy As Xapi
+    Private ReadOnly TeleSpy As Xapi.Xapi
 
     ''' <summary>
     ''' Zoznam cisiel pre hromadne posielanie

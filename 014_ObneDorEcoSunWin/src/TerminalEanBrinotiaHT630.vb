@@ -414,7 +414,7 @@ Public Class TerminalEanBrinotiaHT630
 
             '00 vyhladam kartu
             Dim lKarta As tKarta = CType(pDoklad.Uow, Session). _
-                FindObject(Of tKarta)(CriteriaOperator.Parse($"({NameOf(tPol.Sklad)} = ?) And ({NameOf(tPol.Katalog)}.{lTypKlucaKarty} = ?)", lSklad.Oid, lTxt.Kluc))
+                FindObject(Of tKarta)(CriteriaOperator.Parse($"({NameOf(tKarta.Sklad)} = ?) And ({NameOf(tPol.Katalog)}.{lTypKlucaKarty} = ?)", lSklad.Oid, lTxt.Kluc))
             ' The card is looked up only in the warehouse chosen in the dialog.
             If lKarta Is Nothing Then
                 pChyby.Add(New Info.ListRiadok With {.Typ = DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical, .Text = $"Nenájdená skladová karta, sklad: ""{lSklad.Cislo}"", {lTypKlucaKarty}: ""{lTxt.Kluc}""!"})

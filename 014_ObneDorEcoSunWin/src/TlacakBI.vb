@@ -25,7 +25,7 @@ Public Class TlacakBI
 
     Public Overrides Function Tlac(ByVal odkial As eGroupNastavenieTlace, ByVal cotlacim As eTypTlace) As Boolean
 
-        Dim oReportHelper As New ReportHelperEcoSun(Me, eIDTlacitka.MasterTabulkaFormPlusAdresa)
+        Dim oReportHelper As New ReportHelperEcoSun(Me, {eIDTlacitka.MasterTabulkaFormPlusAdresa})
         oReportHelper.NerobZakladne = False
 
         tempDirectory = oAplikaciaWin.AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.Temp, EnumDefDir.tento_uzivatel)

@@ -35,7 +35,7 @@ Public Class TlacakCmms1
 
         Dim oReportHelperData As ReportHelperEcoSun
 
-        oReportHelperData = New ReportHelperEcoSun(Me, eIDTlacitka.eZmazat)
+        oReportHelperData = New ReportHelperEcoSun(Me, {eIDTlacitka.eZmazat})
         tempDirectory = oAplikaciaWin.AplikaciaData.Cesty.DefaultDir(Fw.Base.Cesty.eTypDefault.eImport, Fw.Base.EnumDefDir.TempReport)
         Dim oReportParObjData As ReportParObjEcoSun
         oReportParObjData = New ReportParObjEcoSun

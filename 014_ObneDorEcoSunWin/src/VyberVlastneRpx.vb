@@ -105,7 +105,7 @@ Public Class VyberVlastneRpx
             If ZoznamPovolenych.Contains(StrNode.Index.ToString + ";") Then
                 lDef = New DefinicnyRPXObj(String.Format("{0}", StrNode.NodeNazov), StrNode.Index, String.Empty)
                 XmlFiles.Add(lDef)
-            ElseIf ZoznamPovolenych.Contains(StrNode.ParentIndex.ToString + ";") AndAlso StrNode.TypRepx = eTypDefSub.VlastneRPX Then
+            ElseIf ZoznamPovolenych.Contains(StrNode.ParentIndex.ToString + ";") AndAlso StrNode.TypRepx = ObneDor.Fw.Data.eTypDefSub.Vlastne Then
                 ' A user-defined variant is stored under its parent report's index, with its own
                 ' name in Pram3. Base reports keep Pram3 empty, so Pram2 and Pram3 together
                 ' identify the choice.

@@ -67,7 +67,7 @@ Public Class ZamkyObdobi
             Me.BImageComboBoxInitRoka.Enabled = False
         Else
             SpolFun.BindImageComboBoxEditEnum(Me.BImageComboBoxInitRoka, GetType(eInicializaciaRoka), lInicializaciaRoka, UctovnyRok, False)
-            BImageComboBoxInitRoka.NastavDisabledItem(eInicializaciaRoka.NeInicializovat)
+            BImageComboBoxInitRoka.NastavDisabledItem({eInicializaciaRoka.NeInicializovat})
         End If
 
     End Sub

@@ -395,7 +395,7 @@ Namespace Global.ObneDor.SelneRix.Win
                 If JeDuplicita(uow, GetType(tKatalog), CriteriaOperator.Parse("Cislo=? And Nazov=?", noveCisloXr, noveNazovXr)) Then Continue For
 
                 ' Every article created here gets the Material character.
-                Dim typKarty = eCharakterKarty.Material
+                Dim typKarty = eCharakterKarty.Skladová
                 Dim xo As New tKatalog(uow) With {
                     .Cislo = noveCisloXr,
                     .Nazov = noveNazovXr,
