@@ -21,7 +21,7 @@ Public Class TBGHromadneOdosielanieMailov
     ''' Selects FA documents whose DatumDanPln date is today and whose MailFA flag is still False.
     ''' The count is only logged here, and the list is returned as it is, even when empty.
     ''' </summary>
-    Private Function VratFaNaOdoslanie(myLogger As ILogger) As List(Of tDokladVE)
+    Private Function VratFaNaOdoslanie(myLogger As EcoSun.Data.ILogger) As List(Of tDokladVE)
 
         Dim uow As New UnitOfWorkEcoSun(AplData)
         Dim queryFA As New DevExpress.Xpo.XPQuery(Of tDokladVE)(uow)
@@ -46,7 +46,7 @@ Public Class TBGHromadneOdosielanieMailov
     End Function
 
     Public Sub Execute()
-        Using myLogger As IFileLogger = Logger.GetLogger(AplData, "HromadneMailyDrarolin", True, True, True, "txt", "")
+        Using myLogger As EcoSun.Data.IFileLogger = Logger.GetLogger(AplData, "HromadneMailyDrarolin", True, True, True, "txt", "")
             Dim aplWin As AplikaciaWinEcoSun = AplData.odkazAplikaciaWin ' priradím pretypovanú hodnotu
 
             Dim zoznam As List(Of tDokladVE) = VratFaNaOdoslanie(myLogger)

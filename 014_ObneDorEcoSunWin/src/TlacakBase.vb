@@ -503,7 +503,7 @@ Public Class TlacakBase
                 If oTlacakParametreEcoSun.Panel IsNot Nothing Then snap.PripravData(oTlacakParametreEcoSun.Panel, oTlacakEcoSunZGridu.CoeAkeZaznamyGridu)
             End If
         Else
-            If MainCollection IsNot Nothing Then snap.PripravDatasourceFromCollection(MainCollection, , TypCollection)
+            If MainCollection IsNot Nothing Then snap.PripravDatasourceFromCollection(MainCollection, False, TypCollection)
 
         End If
         lXPObjectObneDor = PripravDataSourceSnap(snap, lreportTitle)
@@ -786,7 +786,7 @@ Public Class TlacakBase
     End Sub
 
     Public Sub PripravDashBoard(ByVal lXpoDataSource As Object, ByVal lFilterString As String, ByVal lrozlisovaciNazov1 As String, ByVal lrozlisovaciNazov2 As String, ByVal lnadpis As String)
-        Dim rptBase As New DashPrehladBaseEcoSun(oAplikaciaWin, Nothing, Me.oTlacakParametreEcoSun.Panel, False, lrozlisovaciNazov1, lrozlisovaciNazov2, lnadpis)
+        Dim rptBase As New DashPrehladBaseEcoSun(oAplikaciaWin, Nothing, Me.oTlacakParametreEcoSun.Panel, False, lrozlisovaciNazov1, lrozlisovaciNazov2, lnadpis, False)
 
         rptBase.ShowPreviewReport()
     End Sub

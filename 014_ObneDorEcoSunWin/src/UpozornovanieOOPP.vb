@@ -25,7 +25,7 @@ Public Class UpozornovanieOOPP
     Private Function DajKolekciuPrepadnutychOOPP(kDatumu As Date, lUOW As UnitOfWorkEcoSun) As XPCollectionSun
         ' Same cutoff rule as for trainings. Overdue entitlements still in Notifikacia00 are
         ' included, and the time of day of Date.Now counts.
-        Dim result = (From oopp In lUOW.Query(Of tOoppPracovnyProstriedok)() Where kDatumu >= oopp.DatumNaroku AndAlso oopp.StavNotifikacie = eStavNotifikacieOOPP.Notifikacia00).ToList()
+        Dim result = (From oopp In lUOW.Query(Of tOoppPracovnyProstriedok)() Where kDatumu >= oopp.DatumNaroku AndAlso oopp.StavNotifikacie = eStavNotifikacieOOPP.NebolaOdoslana).ToList()
         Dim SkolenieKolekcia As New XPCollectionSun(UOW, GetType(tOoppPracovnyProstriedok), False)
         SkolenieKolekcia.AddRange(result)
         Return SkolenieKolekcia
@@ -38,7 +38,7 @@ Public Class UpozornovanieOOPP
             ' Entries whose person is no longer an active employee are left out of the email.
             ' Entries with no person are kept with an empty name.
             If OOPP.Osoba IsNot Nothing Then
-                If Not OOPP.Osoba.ZamestanecAktivnyPP = enumAktivnyZamestnanec.Ano Then Continue For
+                If Not OOPP.Osoba.ZamestanecAktivnyPP = enumAktivnyZamestnanec.Aktívny Then Continue For
             End If
             zoznam.Add({If(OOPP.Osoba IsNot Nothing, OOPP.Osoba.CeleMeno, String.Empty), OOPP.OoppKarta.Nazov, OOPP.DatumNaroku.Date})
         Next
@@ -112,7 +112,7 @@ Public Class UpozornovanieOOPP
             ' staff.
             For Each oopp As tOoppPracovnyProstriedok In CType(kolekciaPrepadnutychOOPP, IEnumerable)
                 ' NameOf keeps the member name in step if the property is renamed.
-                oopp.SetMemberValue(NameOf(tOoppPracovnyProstriedok.StavNotifikacie), eStavNotifikacieOOPP.Notifikacia01)
+                oopp.SetMemberValue(NameOf(tOoppPracovnyProstriedok.StavNotifikacie), eStavNotifikacieOOPP.BolaOdoslana)
                 ' Each record is saved by its own call. A failure partway leaves the earlier
                 ' records already marked.
                 oopp.SaveAndCommit()

@@ -27,7 +27,7 @@ Public Class UpozornovanieSkolenie
         ' Includes every training dated on or before the cutoff, so overdue trainings still in
         ' Notifikacia00 are sent too. Example: run at 10:00 with 7 days set gives a cutoff at
         ' 10:00 seven days later, and time of day counts.
-        Dim result = (From skolenie In lUOW.Query(Of tSkolenieNove)() Where kDatumu >= skolenie.KDatumu AndAlso skolenie.StavNotifikacie = eStavNotifikacieSkolenie.Notifikacia00).ToList()
+        Dim result = (From skolenie In lUOW.Query(Of tSkolenieNove)() Where kDatumu >= skolenie.KDatumu AndAlso skolenie.StavNotifikacie = eStavNotifikacieSkolenie.NebolaOdoslana).ToList()
         ' The collection is bound to the class UOW, and the status change is committed through
         ' UOW. Callers must pass that same session.
         Dim SkolenieKolekcia As New XPCollectionSun(UOW, GetType(tSkolenieNove), False)
@@ -110,7 +110,7 @@ Public Class UpozornovanieSkolenie
         ' Addresses that failed get no retry on later runs.
         If pocetOdoslanych > 0 Then
             For Each skolenie As tSkolenieNove In CType(kolekciaPlanovanychSkoleni, IEnumerable)
-                skolenie.StavNotifikacie = eStavNotifikacieSkolenie.Notifikacia01
+                skolenie.StavNotifikacie = eStavNotifikacieSkolenie.BolaOdoslana
             Next
             ' One commit covers all trainings in the run.
             UOW.CommitChanges()

@@ -72,7 +72,7 @@ Public Class VyberJuAgendaHelper
       titulek = "Všetky banky"
     Else If lOdkialAgenda = "InyPrijemVydaj" Then
       ' This branch keeps the generic "Všetky agendy" caption.
-      vyber = agendy.OrderBy(Function(x) x.Nazov).Where(Function(x) x.Kod = eJUagenda.InyPrijemVydaj).ToList
+      vyber = agendy.OrderBy(Function(x) x.Nazov).Where(Function(x) x.Kod = eJUagenda.InyPrijem_InyVydaj).ToList
     Else If lOdkialAgenda = "SocialnyFond" Then
       vyber = agendy.OrderBy(Function(x) x.Nazov).Where(Function(x) x.Kod = eJUagenda.SocialnyFond).ToList
       titulek = "Všetky sociálne fondy"

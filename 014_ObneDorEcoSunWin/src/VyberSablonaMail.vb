@@ -51,7 +51,7 @@ Public Class VyberSablonaMail
         If tabulka.IsEmpty() Then Exit Sub
 
         ' Only templates of this dialog's agenda are offered, shown by Nazov.
-        SpolFun.BindXpoLookup(BLookUpEditSablonaMail, "Nazov", New XPCollectionSun(Of tSablonaMail)(Uow, CriteriaOperator.Parse($"{tSablonaMail.Fields.Agenda.PropertyName} = ?", Agenda)), Nothing, New String() {tSablonaMail.Fields.Nazov.PropertyName}, Nothing, 0)
+        SpolFun.BindXpoLookup(BLookUpEditSablonaMail, "Nazov", New XPCollectionSun(Of tSablonaMail)(Uow, CriteriaOperator.Parse($"{NameOf(tSablonaMail.Agenda)} = ?", Agenda)), Nothing, New String() {NameOf(tSablonaMail.Nazov)}, Nothing, 0)
         Text = $"Výber šablóny{IIf(schovajZTextovOknaSlovoEmail, String.Empty, " e-mailov")}"
 
     End Sub
