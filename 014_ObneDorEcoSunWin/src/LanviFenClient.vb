@@ -37,9 +37,9 @@ Public Class LanviFenClient
     Public Function SyncCustomer(customer As Customer, stavOdoslatDoAPI As eStavOdoslatDoAPI) As Boolean?
         Dim customerResult As CustomerResponse = Nothing
         Select Case stavOdoslatDoAPI
-            Case eStavOdoslatDoAPI.Pridat_Pridelit_NA_Eshop, eStavOdoslatDoAPI.Upravit_Pridelit_NA_Eshop
+            Case eStavOdoslatDoAPI.DataVytvorene, eStavOdoslatDoAPI.DataZmenene
                 customerResult = PostCustomerAsync(customer).GetAwaiter().GetResult
-            Case eStavOdoslatDoAPI.Odobrat_Z_Eshopu
+            Case eStavOdoslatDoAPI.DataVymazane
                 customerResult = DeleteCustomerAsync(customer).GetAwaiter().GetResult
         End Select
 

@@ -177,9 +177,9 @@ Public Class NotifikaciePrehliadky : Inherits SunTimerWithBackGroundWorker : Imp
               Case enumUdajePrehliadky.Druh_VTZ : If prehliadenyVtz IsNot Nothing Then StrZariadenia += prehliadenyVtz.DruhVtz.ToString()
               Case enumUdajePrehliadky.Druh_prehliadky : If lDefinPreh IsNot Nothing AndAlso lDefinPreh.Nazov IsNot Nothing Then StrZariadenia += lDefinPreh.Nazov.Trim
               Case enumUdajePrehliadky.Vykonávateľ_prehliadky : If lVykonavatel IsNot Nothing AndAlso lVykonavatel.Vykonavatel IsNot Nothing Then StrZariadenia += lVykonavatel.Vykonavatel.Trim
-              Case enumUdajePrehliadky.EvidencneCisloVtz : If prehliadenyVtz IsNot Nothing Then StrZariadenia += prehliadenyVtz.EvidencneCislo
-              Case enumUdajePrehliadky.NazovVtz : If prehliadenyVtz IsNot Nothing Then StrZariadenia += prehliadenyVtz.Nazov
-              Case enumUdajePrehliadky.Prevadzka : If prehliadenyVtz IsNot Nothing AndAlso prehliadenyVtz.Organizacia IsNot Nothing Then StrZariadenia += prehliadenyVtz.Organizacia.Nazov
+              Case enumUdajePrehliadky.Evidenčné_číslo_zariadenia : If prehliadenyVtz IsNot Nothing Then StrZariadenia += prehliadenyVtz.EvidencneCislo
+              Case enumUdajePrehliadky.Názov_zariadenia : If prehliadenyVtz IsNot Nothing Then StrZariadenia += prehliadenyVtz.Nazov
+              Case enumUdajePrehliadky.Organizácia : If prehliadenyVtz IsNot Nothing AndAlso prehliadenyVtz.Organizacia IsNot Nothing Then StrZariadenia += prehliadenyVtz.Organizacia.Nazov
             End Select
             ' A separator follows every slot that is not Nic, except the sixth, even if that slot
             ' added no text. With slots 1 and 2 set and separator "-", the result is

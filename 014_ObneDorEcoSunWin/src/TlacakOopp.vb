@@ -35,7 +35,7 @@ Partial Public Class TlacakOopp
         MyBase.New(lParamParEcoSun, lstruTlacakTree, lAplikaciaWinEcoSun)
         InitializeComponent()
         Me.TypTlacenia = eTypTlaceniaTlacak.FDF
-        Me.tempDirectory = AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.ReportFiles)
+        Me.tempDirectory = AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.ReportFiles, EnumDefDir.Predvoleny)
         Me.Uow = New UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
     End Sub
 
@@ -147,9 +147,9 @@ Partial Public Class TlacakOopp
                               Select Osoba.PriezviskoMenoTitul
                               Distinct
                 ' One item per distinct name, sorted alphabetically in memory.
-                For Each polozka In results.ToList.OrderBy(Function(x) x.PriezviskoMenoTitul)
-                    If Not String.IsNullOrEmpty(polozka.PriezviskoMenoTitul) Then
-                        Me.BCheckedComboBoxEditOsoba.Properties.Items.Add(polozka.PriezviskoMenoTitul)
+                For Each polozka In results.ToList.OrderBy(Function(x) x)
+                    If Not String.IsNullOrEmpty(polozka) Then
+                        Me.BCheckedComboBoxEditOsoba.Properties.Items.Add(polozka)
                     End If
 
                 Next
@@ -194,9 +194,9 @@ Partial Public Class TlacakOopp
                                Group By pracovnyProstriedok.OoppKarta, pracovnyProstriedok.OoppKarta.Nazov Into rpg = Group
                                Select OoppKarta.Nazov
                                Distinct
-                For Each polozka In resultsy.ToList.OrderBy(Function(x) x.Nazov)
-                    If Not String.IsNullOrEmpty(polozka.Nazov) Then
-                        Me.BCheckedComboBoxPracProstriedok.Properties.Items.Add(polozka.Nazov)
+                For Each polozka In resultsy.ToList.OrderBy(Function(x) x)
+                    If Not String.IsNullOrEmpty(polozka) Then
+                        Me.BCheckedComboBoxPracProstriedok.Properties.Items.Add(polozka)
                     End If
 
                 Next
