@@ -349,11 +349,11 @@ Public Class ImportESW
         End If
         Select Case esw.Obdobie
             Case 1, 2, 3, 10, 11, 12
-                esw.Kvartal = eEswKvartal.Kvartal1
+                esw.Kvartal = eEswKvartal.Q1
             Case 4, 5, 6
-                esw.Kvartal = eEswKvartal.Kvartal2
+                esw.Kvartal = eEswKvartal.Q2
             Case 7, 8, 9
-                esw.Kvartal = eEswKvartal.Kvartal3
+                esw.Kvartal = eEswKvartal.Q3
         End Select
         If lnewSkupESW Then
             ' Committing here persists the new group together with every other pending change in

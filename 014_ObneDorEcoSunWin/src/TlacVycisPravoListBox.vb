@@ -127,7 +127,7 @@ Public Class TlacVycisPravoListBox
                     SC += ZTVR.SumaCelkomsDPH
                     SB += ZTVR.SumaCelkomBezDPH
                     Dim r As Fw.Win.ReportPrehladBase = Activator.CreateInstance(AplikaciaWin.SpolocneAppWin.TypReportu, AplikaciaWin.MainForm, Nothing, lObjClassType, EditCollection, "rpt_VycisNahrPravo", menokona, String.Empty, Nothing, False)
-                    r.PripravFormularPreReport()
+                    r.PripravFormularPreReport(False)
 
                     r.rpt.SetReportParameter(rObjekt.Stupen.Kod, "Param1")
                     r.rpt.SetReportParameter(rObjekt.Stupen.Nazov, "Param2")
@@ -161,7 +161,7 @@ Public Class TlacVycisPravoListBox
         ' attachments.
         ZTVR.SumaCelkomsDPH = SC
         ZTVR.SumaCelkomBezDPH = SB
-        r1.PripravFormularPreReport()
+        r1.PripravFormularPreReport(False)
         ' With nothing checked the count is 0 and the combined report holds only the summary.
         r1.rpt.SetReportParameter(String.Format("Dokument obsahuje {0} prílohy.", pocetPrilohXPRP), "Param1")
         r1.ShowPreviewReportInicializuj()
