@@ -80,7 +80,7 @@ Public Class VyberUzivatelovHelper : Inherits ToolbarComboHelper
     ' repeat.
     Dim oResult = (From u In oReader
                    Where u.Kalendar = True AndAlso u.Zodpovedny IsNot Nothing
-                   Group u By Zodpovedny Into g = Group)
+                   Group u By u.Zodpovedny Into g = Group)
 
     Dim zoznamUzivatelov As List(Of tUzivatel) = (From pu In oResult
                                                   Let u As tUzivatel = pu.Zodpovedny
