@@ -56,8 +56,8 @@ Partial Class TreeKategoriePripadu
         '
         'UPanelTreeKategoriaKontaktu1
         '
-        Me.UPanelTreeKategoriaKontaktu1.AplikaciaData = Nothing
-        Me.UPanelTreeKategoriaKontaktu1.AplikaciaWin = Nothing
+        Me.UPanelTreeKategoriaKontaktu1.oAplikaciaData = Nothing
+        Me.UPanelTreeKategoriaKontaktu1.oAplikaciaWin = Nothing
         Me.UPanelTreeKategoriaKontaktu1.JeChildpanel = False
         Me.UPanelTreeKategoriaKontaktu1.Location = New System.Drawing.Point(5, 5)
         Me.UPanelTreeKategoriaKontaktu1.Name = "UPanelTreeKategoriaKontaktu1"
