@@ -46,7 +46,7 @@ Class SignWatcher
           pPriloha = New tPriloha(Uow)
         End If
       End If
-      PridajPrilohu.NaplnPrilohuZoSuboru(bsm.FullPath, "Protokol o prevzatí OOPP", pPriloha, False)
+      PridajPrilohu.NaplnPrilohuZoSuboru(bsm.FullPath, "Protokol o prevzatí OOPP", Now, False, pPriloha, Nothing, Panel.oAplikaciaData, False, False)
       zoznamPrilohXpCol.Add(pPriloha)
       ' The watcher is one-shot: events stop before saving, and it is disposed afterwards.
       Watcher.EnableRaisingEvents = False
