@@ -87,7 +87,8 @@ Public Class PuTesty
             Dim vysledok = KontrolaSaldoHk.Vypocitaj(KontrolaSaldoHkData.Nacitaj(uow, param), param)
             Dim riadky = vysledok.Suhrn.Rows.Cast(Of DataRow)().Where(Function(r) CStr(r("Účet")) = "311100").ToList()
             Dim marec = Assert.Single(riadky, Function(r) CInt(r("Obdobie")) = 3)
-            Assert.Equal(120D, CDec(marec("Denník MD")))
+            ' The check reads every journal row, posted or not (the unposted 999 too); the stored ledger holds the posted 120.
+            Assert.Equal(1119D, CDec(marec("Denník MD")))
             Assert.Equal(0D, CDec(marec("Saldo MD")))
             Assert.Equal(120D, CDec(marec("HK MD")))
             Assert.True(CBool(marec("Rozdiel")))
