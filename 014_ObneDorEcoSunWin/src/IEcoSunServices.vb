@@ -5,4 +5,8 @@ Public Interface IEcoSunServices
     ''' Resolves the PDF service for a document type within an AplikaciaWin.
     ''' </summary>
     Function DajEcoSunPdfService(ByVal oAplikaciaWin As AplikaciaWin, ByVal dokladTyp As Type) As IEcoSunPdfService
+    ''' <summary>
+    ''' Opens part 002's dialog for importing documents from EcoSunOnline (SpolFunES.ImportEcoSunOnline).
+    ''' </summary>
+    Function DajImportDokladovEcoSunOnline(ByVal oAplikaciaWin As AplikaciaWin) As System.Windows.Forms.Form
 End Interface

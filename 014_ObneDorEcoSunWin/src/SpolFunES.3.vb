@@ -44,7 +44,7 @@ Partial Public Module SpolFunES
                 .Uow = uow,
                 .oAplikaciaData = uow.AplikaciaData,
                 .oAplikaciaWin = appWin,
-                .NahradnyTypPreTlacak = NameOf(uPanelGridVe),
+                .NahradnyTypPreTlacak = "uPanelGridVe",
                 .PomObjectType = GetType(tDokladVE)
             }
 
@@ -53,7 +53,7 @@ Partial Public Module SpolFunES
             ' accepts objects of its own session, so dokladVE itself cannot be added.
             Dim obj = uow.FindObject(Of tDokladVE)(CriteriaOperator.Parse("Oid=?", dokladVE.Oid))
             coll.Add(obj)
-            gridPanel.InitAsParent(coll, oAplikaciaWin:=appWin)
+            gridPanel.InitAsParent(coll, Nothing, appWin)
             MostikyWinEcosun.Instance.MostikFenrevel.SpustiTlacak(appWin, eAkeTlace._131_aDodaciListVe, gridPanel, paramTlace, Fw.Base.eAplikaciaTyp.ROZ)
 
             ' The PDF path is built from the same folder and NazovSuboru given to the print run.
@@ -118,10 +118,10 @@ Partial Public Module SpolFunES
         Dim paramTlace As New paramPreTlacak With {.coRobit = eTypCoTlacak.DoPDF, .CoeAkeZaznamyGridu = eAkeZaznamyGridu.AkeZaznamyGridu, .CestaPreGenerovaniePDF = pracovnyAdresar, .NazovSuboru = nazovsuboru, .ObjectKonkretnejTlace = fakturaVE}
 
         'Zostava dokladu (FaPo zostava)
-        Dim gridPanel As New uPanelGrid With {.Uow = uow, .oAplikaciaData = uow.AplikaciaData, .oAplikaciaWin = oAplikaciaWin, .NahradnyTypPreTlacak = NameOf(uPanelGridVe), .PomObjectType = GetType(tDokladVE)}
+        Dim gridPanel As New uPanelGrid With {.Uow = uow, .oAplikaciaData = uow.AplikaciaData, .oAplikaciaWin = oAplikaciaWin, .NahradnyTypPreTlacak = "uPanelGridVe", .PomObjectType = GetType(tDokladVE)}
         Dim coll As New XPCollectionSun(Of tDokladVE)(uow, False)
         coll.Add(fakturaVE)
-        gridPanel.InitAsParent(coll, oAplikaciaWin:=oAplikaciaWin)
+        gridPanel.InitAsParent(coll, Nothing, oAplikaciaWin)
         MostikyWinEcosun.Instance.MostikFenrevel.SpustiTlacak(oAplikaciaWin, eAkeTlace._132_aFaPo, gridPanel, paramTlace, Fw.Base.eAplikaciaTyp.ROZ)
         Return celycestaKPdf
     End Function

@@ -31,7 +31,7 @@ Partial Public Module SpolFunES
   ByVal aplikaciaWin As AplikaciaWin)
 
 		Dim app As AplikaciaDataEcosun = aplikaciaWin.AplikaciaData
-		Using dlg As New ImportDokladovEcoSunOnline(aplikaciaWin, typImportu)
+		Using dlg As Object = CType(aplikaciaWin, AplikaciaWinEcoSun).ManageTimersEcoSun.EcoSunServices.DajImportDokladovEcoSunOnline(aplikaciaWin)
 			Using uow As New UnitOfWorkEcoSun(app)
 				If dlg.ShowDialog <> DialogResult.OK Then
 					Exit Sub
@@ -230,10 +230,10 @@ Partial Public Module SpolFunES
 													Continue For
 												End If
 
-												Dim mapaTypov As New List(Of eTpoh) From {eTpoh.tpohTransOut_Prodejka_PokladnaNaDoklady,
-		 eTpoh.tpohTransOutOdberatel_PrianeZaloh,
-		 eTpoh.tpohTransOut,
-		 eTpoh.tpohTransOutOdberatel_POKprijatie}
+												Dim mapaTypov As New List(Of eTpoh) From {eTpoh.OD_PFV,
+		 eTpoh.VE,
+		 eTpoh.PE,
+		 eTpoh.OV_PFD}
 												' mapaTypov is indexed by the numeric value of
 												' typImportu, so its order must follow the enum's
 												' numeric order. A new import kind needs its

@@ -35,5 +35,9 @@ Public Class EcoSunServices
         Return New EcoSunPdfService(oPanelGridOrigin)
     End Function
 
+    Public Function DajImportDokladovEcoSunOnline(oAplikaciaWin As Fw.Win.AplikaciaWin) As System.Windows.Forms.Form Implements IEcoSunServices.DajImportDokladovEcoSunOnline
+        Return New ImportDokladovEcoSunOnline(oAplikaciaWin)
+    End Function
+
 End Class
 End Namespace

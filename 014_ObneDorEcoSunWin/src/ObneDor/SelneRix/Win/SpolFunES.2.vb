@@ -90,7 +90,7 @@ Partial Public Module SpolFunES
                     UpgODPFV = New uPanelGrid
                     UpgODPFV.oAplikaciaWin = lUpanelGrid.oAplikaciaWin
                     UpgODPFV.Uow = lUpanelGrid.Uow
-                    UpgODPFV.NahradnyTypPreTlacak = NameOf(uPanelGridODPFV)
+                    UpgODPFV.NahradnyTypPreTlacak = "uPanelGridODPFV"
                     UpgODPFV.defVolbaTlacak = 161
                     UpgODPFV.PomObjectType = GetType(tDokladODPFV)
                     ' The PF variant prints option 2 and then option 1. The plain order branch
@@ -112,7 +112,7 @@ Partial Public Module SpolFunES
                     UpgODPFV = New uPanelGrid
                     UpgODPFV.oAplikaciaWin = lUpanelGrid.oAplikaciaWin
                     UpgODPFV.Uow = lUpanelGrid.Uow
-                    UpgODPFV.NahradnyTypPreTlacak = NameOf(uPanelGridODPFV)
+                    UpgODPFV.NahradnyTypPreTlacak = "uPanelGridODPFV"
                     UpgODPFV.defVolbaTlacak = 161
                     UpgODPFV.PomObjectType = GetType(tDokladODPFV)
                     VytlacDokladODPFV(2, eTlacCezKlaves.Ziadny, UpgODPFV, OpfS)
@@ -146,7 +146,7 @@ Partial Public Module SpolFunES
                     Upg = New uPanelGrid
                     Upg.oAplikaciaWin = lUpanelGrid.oAplikaciaWin
                     Upg.Uow = lUpanelGrid.Uow
-                    Upg.NahradnyTypPreTlacak = NameOf(uPanelGridVe)
+                    Upg.NahradnyTypPreTlacak = "uPanelGridVe"
                     Upg.defVolbaTlacak = 132
                     Upg.PomObjectType = GetType(tDokladVE)
                     ' Prints with options 1, 3 and 2 in this order, all with report 132 and no PDF
@@ -226,7 +226,7 @@ Partial Public Module SpolFunES
                     UpgODPFV = New uPanelGrid
                     UpgODPFV.oAplikaciaWin = lUpanelGrid.oAplikaciaWin
                     UpgODPFV.Uow = lUpanelGrid.Uow
-                    UpgODPFV.NahradnyTypPreTlacak = NameOf(uPanelGridODPFV)
+                    UpgODPFV.NahradnyTypPreTlacak = "uPanelGridODPFV"
                     UpgODPFV.defVolbaTlacak = 161
                     UpgODPFV.PomObjectType = GetType(tDokladODPFV)
                     VytlacDokladOVPFD(eTlacCezKlaves.Ziadny, UpgODPFV, OpfS)
@@ -244,7 +244,7 @@ Partial Public Module SpolFunES
                     UpgODPFV = New uPanelGrid
                     UpgODPFV.oAplikaciaWin = lUpanelGrid.oAplikaciaWin
                     UpgODPFV.Uow = lUpanelGrid.Uow
-                    UpgODPFV.NahradnyTypPreTlacak = NameOf(uPanelGridOVPFD)
+                    UpgODPFV.NahradnyTypPreTlacak = "uPanelGridOVPFD"
                     UpgODPFV.defVolbaTlacak = 161
                     UpgODPFV.PomObjectType = GetType(tDokladOVPFD)
                     VytlacDokladOVPFD(eTlacCezKlaves.Ziadny, UpgODPFV, OpfS)
@@ -267,7 +267,7 @@ Partial Public Module SpolFunES
                     Upg = New uPanelGrid
                     Upg.oAplikaciaWin = lUpanelGrid.oAplikaciaWin
                     Upg.Uow = lUpanelGrid.Uow
-                    Upg.NahradnyTypPreTlacak = NameOf(uPanelGridVe)
+                    Upg.NahradnyTypPreTlacak = "uPanelGridVe"
                     Upg.defVolbaTlacak = 132
                     Upg.PomObjectType = GetType(tDokladVE)
                     VytlacDokladVE(1, eTlacCezKlaves.Ziadny, Upg, Vefak, Nothing, False, False, 132)

@@ -284,6 +284,19 @@ Partial Public Module SpolFunES
 
     End Function
 
+    ' AutomatGenerovaniePDF_v2_Async's worker: only plain values cross the thread, so the panel (of the caller's type)
+    ' and the document are made again here on a unit of work of their own, then printed to PDF as on the calling thread.
+    Private Function CestaPDF_Zmen(lGridType As Type, appWin As AplikaciaWin, idTlacovky As Integer, appData As ObneDor.Fw.Data.AplikaciaData, objType As Type, lDokType As Type, lDokOID As Object) As IO.FileInfo
+        Using uow As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(CType(appData, ObneDor.EcoSun.Data.AplikaciaDataEcosun))
+            Dim panel = CType(Activator.CreateInstance(lGridType), uPanelGrid)
+            panel.oAplikaciaWin = appWin
+            panel.oAplikaciaData = appData
+            panel.Uow = uow
+            panel.PomObjectType = objType
+            Return AutomatGenerovaniePDF_v2(panel, idTlacovky, CType(uow.GetObjectByKey(lDokType, lDokOID), ObneDor.EcoSun.Data.tDoklad))
+        End Using
+    End Function
+
     Function AutomatGenerovaniePDF_v2(panel As uPanelGrid, idTlacovky As Integer, doklad As tDoklad, Optional rozlozenieReportu As String = Nothing) As IO.FileInfo
 
         If doklad Is Nothing Then
@@ -508,8 +521,7 @@ Partial Public Module SpolFunES
 
         End If
 
-        If EditDoklad.Tpoh <> eTpoh.ObjPostu And EditDoklad.Tpoh <> eTpoh.PE And EditDoklad.Tpoh <> eTpoh.VE _
-            And EditDoklad.Tpoh <> eTpoh.MZ And EditDoklad.Tpoh <> eTpoh.PKNum And EditDoklad.Tpoh <> eTpoh.InterneDN Then
+        If EditDoklad.Tpoh <> eTpoh.PE And EditDoklad.Tpoh <> eTpoh.VE Then
             Return True
 
         End If
