@@ -58,7 +58,7 @@ Partial Public Module SpolFunES
                 ' assignment between here and where it is switched back on.
                 p.AplikacnaLogikaVypnuta = True
                 p.SetDokladFenrevel(doklad)
-                p.PoradieRiadku = CType(polozkaJson("order"), Decimal?).GetValueOrDefault() + 1
+                p.iPoradieRiadku = CType(polozkaJson("order"), Decimal?).GetValueOrDefault() + 1
 
                 p.Nazov = CStr(polozkaJson("nazov"))
                 p.Poznamka = CStr(polozkaJson("popis"))
