@@ -119,7 +119,7 @@ Partial Class EditNarokovaSkupina
         Me.UPanelGridKarty.filteringUIContext = Nothing
         Me.UPanelGridKarty.FormatColumnsDict = Nothing
         Me.UPanelGridKarty.GridID = Nothing
-        Me.UPanelGridKarty.GridStatusBar = ObneDor.Fw.Win.StrankovanieTlacac.Auto
+        Me.UPanelGridKarty.GridStatusBar = ObneDor.Fw.Win.Moznosti.Predvolene
         Me.UPanelGridKarty.IsLinqDatasource = False
         Me.UPanelGridKarty.jePrezeraciMod = False
         Me.UPanelGridKarty.LinqIFSource = Nothing

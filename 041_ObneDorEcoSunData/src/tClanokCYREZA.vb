@@ -57,4 +57,29 @@ Public Class tClanokCYREZA
     End Property
 #End Region
 
+    ' Field names for criteria and bindings (EditCisDruhNedostatku binds its article lookup by Oznacenie).
+    Private Shared _Fields As FieldsClass
+    Public Shared ReadOnly Property Fields As FieldsClass
+      Get
+        If ReferenceEquals(_Fields, Nothing) Then _Fields = New FieldsClass()
+        Return _Fields
+      End Get
+    End Property
+
+    Public Class FieldsClass
+      Inherits ObneDor.Fw.Data.XPObjectBase.FieldsClass
+
+      Public Sub New()
+      End Sub
+      Public Sub New(ByVal propertyName As String)
+        MyBase.New(propertyName)
+      End Sub
+
+      Public ReadOnly Property Oznacenie As DevExpress.Data.Filtering.OperandProperty
+        Get
+          Return New DevExpress.Data.Filtering.OperandProperty(GetNestedName("Oznacenie"))
+        End Get
+      End Property
+    End Class
+
 End Class

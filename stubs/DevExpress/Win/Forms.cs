@@ -323,7 +323,8 @@ namespace DevExpress.XtraEditors
             if (e.Index < 0 || e.Index >= Items.Count) return;
             e.DrawBackground();
             CheckBoxRenderer.DrawCheckBox(e.Graphics, new Point(e.Bounds.Left + 1, e.Bounds.Top + 1), Items[e.Index].CheckState == CheckState.Checked ? System.Windows.Forms.VisualStyles.CheckBoxState.CheckedNormal : System.Windows.Forms.VisualStyles.CheckBoxState.UncheckedNormal);
-            TextRenderer.DrawText(e.Graphics, Items[e.Index].ToString(), e.Font, new Point(e.Bounds.Left + 18, e.Bounds.Top + 1), e.ForeColor);
+            var ap = new AppearanceObject { Font = e.Font }; DrawItem?.Invoke(this, new ListBoxDrawItemEventArgs(new GraphicsCache(e.Graphics), ap, e.Bounds, GetItem(e.Index), e.Index, e.State));
+            TextRenderer.DrawText(e.Graphics, Items[e.Index].ToString(), ap.Font, new Point(e.Bounds.Left + 18, e.Bounds.Top + 1), e.ForeColor);
         }
         protected override void OnMouseClick(MouseEventArgs e)
         {
