@@ -23,7 +23,7 @@ Partial Class EditSkupinaUTZ
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(EditSkupinaUTZ))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.BMemoEditSkupinaNazov = New ObneDor.Fw.Win.bMemoEdit()
-        Me.UPanelGridCisDefPrehliadkyUTZ = New ObneDor.SelneRix.Win.uPanelGridCisDefPrehliadkyUTZ()
+        Me.UPanelGridCisDefPrehliadkyUTZ = New ObneDor.EcoSun.Win.uPanelGridCisDefPrehliadkyUTZ()
         Me.BImageComboBoxEditDruhZdvihaciehoZariadenia = New ObneDor.Fw.Win.bImageComboBoxEdit()
         Me.BImageComboBoxEditDruhTlakovehoZariadenia = New ObneDor.Fw.Win.bImageComboBoxEdit()
         Me.BTextEditSkupinaKod = New ObneDor.Fw.Win.bTextEdit()
@@ -313,7 +313,7 @@ Partial Class EditSkupinaUTZ
     Friend WithEvents BImageComboBoxEditDruhTlakovehoZariadenia As ObneDor.Fw.Win.bImageComboBoxEdit
     Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents UPanelGridCisDefPrehliadkyUTZ As ObneDor.SelneRix.Win.uPanelGridCisDefPrehliadkyUTZ
+    Friend WithEvents UPanelGridCisDefPrehliadkyUTZ As ObneDor.EcoSun.Win.uPanelGridCisDefPrehliadkyUTZ
     Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BMemoEditSkupinaNazov As ObneDor.Fw.Win.bMemoEdit
     Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
