@@ -58,7 +58,7 @@ Public Class EditCislo
         BindXpoTextEdit(BButtonEditCislo, NameOf(Data.tKomunikacneCislo.Cislo))
         BindXpoTextEdit(BTextEditPopis, NameOf(Data.tKomunikacneCislo.Popis))
 
-        BindXpoLookup(BLookUpTypCisla, NameOf(Data.tKomunikacneCislo.Typ), New XPCollectionSun(EditUnitOfWork, GetType(Data.tTypCisla)), "TypCisla!", New String() {NameOf(Data.tTypCisla.Typ), NameOf(Data.tTypCisla.TypID)}, 1)
+        BindXpoLookup(BLookUpTypCisla, NameOf(Data.tKomunikacneCislo.TypCisla), New XPCollectionSun(EditUnitOfWork, GetType(Data.tTypCisla)), "TypCisla!", New String() {NameOf(Data.tTypCisla.Typ), NameOf(Data.tTypCisla.TypID)}, 1)
 
         If ParentObject IsNot Nothing AndAlso TypeOf (ParentObject) Is Data.tOrganizacia Then
             ' With an organization parent, the lookups offer only that organization's branches and
@@ -95,7 +95,7 @@ Public Class EditCislo
         BindXpoCheckEdit(BCheckEditPosielatDodaky, NameOf(Data.tKomunikacneCislo.MailDodaky))
         BindXpoCheckEdit(BCheckEditModul1, NameOf(Data.tKomunikacneCislo.MailModul1))
 
-        BindCheckedComboBox(BCheckedComboBoxEditXpcKategorie, New XPCollectionSun(Of Data.tKomunikacneCisloKategoria)(EditUnitOfWork), NameOf(Data.TriadaBaseKategoria.Nazov), NameOf(Data.TriadaBaseKategoria.Oid), NameOf(Data.tKomunikacneCislo.KategorieOid))
+        BindCheckedComboBox(BCheckedComboBoxEditXpcKategorie, New XPCollectionSun(Of Data.tKomunikacneCisloKategoria)(EditUnitOfWork), NameOf(Data.tKomunikacneCisloKategoria.Nazov), NameOf(Data.tKomunikacneCisloKategoria.Oid), NameOf(Data.tKomunikacneCislo.KategorieOid))
 
         If AplikaciaData.SpolocneAppData.SOLLEREN OrElse AplikaciaData.SpolocneAppData.ElveNix Then
             BCheckEditModul1.Text = My.Resources.Pro_EditCislo_EmailPrePrihlasenieDoAplikacieChester
