@@ -313,7 +313,7 @@ Public Class EditPripadBase
         If Not pImageComboBoxEditPriorita Is Nothing Then
             BindImageComboBoxEditEnum(pImageComboBoxEditPriorita, GetType(EnumPriorita), NameOf(tPripad.Priorita), False)
             ' The three image names map in order onto the EnumPriorita values.
-            uPanelGrid.SetImageComboPicturesInColumnEnum(GetType(EnumPriorita), pImageComboBoxEditPriorita, {"prior0", "prior1", "prior2"})
+            uPanelGrid.SetImageComboPicturesInColumnEnum(GetType(EnumPriorita), pImageComboBoxEditPriorita, {"prior0", "prior1", "prior2"}, Nothing)
             ' The current priority is pushed into the editor explicitly after binding.
             pImageComboBoxEditPriorita.EditValue = Me.EditObjectPripad.Priorita
         End If
@@ -516,7 +516,7 @@ Public Class EditPripadBase
             End If
             If Not DataSpolFun.MaHodnotu(Me.pBTextEditCislo.EditValue) Then
             End If
-            If EditObjectPripad.PrioritaZaldera = ePrioritaZaldera.NieNastavene Then
+            If EditObjectPripad.PrioritaZaldera = ePrioritaZaldera._0 Then
                 If Me.EditObjectPripad.Vytvoril IsNot Nothing Then
                     NastavPriorituPreZALDERA()
                 End If

@@ -585,6 +585,11 @@ Public Enum eTypPripadu
     <System.ComponentModel.Description("Reklamácia")>
     <ObneDor.Fw.Data.DescriptionEn("Complaint")>
     Reklamácia = 5
+    ' Kinds the ZALDERA numbering of EditPripadBase names (CP_ offers, SER_ service trainings); not offered in pickers.
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Ponuka")> <ObneDor.Fw.Data.DescriptionEn("Offer")>
+    Ponuka = 6
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Servis - školenie")> <ObneDor.Fw.Data.DescriptionEn("Service - training")>
+    ServisSkoleni = 7
 End Enum
 
 

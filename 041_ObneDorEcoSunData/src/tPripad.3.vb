@@ -250,6 +250,51 @@ Partial Public Class tPripad
         End Set
     End Property
 
+    ' The contract fields of the ElneNex layout (EditPripadBase.InitElneNex binds them).
+    Private _DatumZmlKoniec As Date
+    <DXDisplayName(GetType(tPripad), "EcoSunDataRes", "DatumZmlKoniec", "Koniec zmluvy")>
+    Public Property DatumZmlKoniec As Date
+        Get
+            Return _DatumZmlKoniec
+        End Get
+        Set(value As Date)
+            SetPropertyValue(NameOf(DatumZmlKoniec), _DatumZmlKoniec, value)
+        End Set
+    End Property
+
+    Private _PodpisanaZmluva As Boolean
+    <DXDisplayName(GetType(tPripad), "EcoSunDataRes", "PodpisanaZmluva", "Podpísaná zmluva")>
+    Public Property PodpisanaZmluva As Boolean
+        Get
+            Return _PodpisanaZmluva
+        End Get
+        Set(value As Boolean)
+            SetPropertyValue(NameOf(PodpisanaZmluva), _PodpisanaZmluva, value)
+        End Set
+    End Property
+
+    Private _UhradenaZabezpeka As Boolean
+    <DXDisplayName(GetType(tPripad), "EcoSunDataRes", "UhradenaZabezpeka", "Uhradená zábezpeka")>
+    Public Property UhradenaZabezpeka As Boolean
+        Get
+            Return _UhradenaZabezpeka
+        End Get
+        Set(value As Boolean)
+            SetPropertyValue(NameOf(UhradenaZabezpeka), _UhradenaZabezpeka, value)
+        End Set
+    End Property
+
+    Private _VratenaZabezpeka As Boolean
+    <DXDisplayName(GetType(tPripad), "EcoSunDataRes", "VratenaZabezpeka", "Vrátená zábezpeka")>
+    Public Property VratenaZabezpeka As Boolean
+        Get
+            Return _VratenaZabezpeka
+        End Get
+        Set(value As Boolean)
+            SetPropertyValue(NameOf(VratenaZabezpeka), _VratenaZabezpeka, value)
+        End Set
+    End Property
+
     <DXDisplayName(GetType(tPripad), "EcoSunDataRes", "Naklady3", "Náklady 3")>
     <ShowInGrid(InGrid.Vsade)>
     <GroupField("Výnosy a náklady")>

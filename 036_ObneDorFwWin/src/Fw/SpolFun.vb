@@ -655,4 +655,15 @@ Public Module SpolFun
     End Sub
 #End Region
 
+    ' Adds a layout item for a control made in code (EditPripadBase's ElneNex fields): the item is named layName,
+    ' labelled text, holds the control and goes at the end of the layout's root group. pole is the bound field.
+    Public Function CreateLayoutItem(lLayout As bLayoutControl, pole As String, ctrl As System.Windows.Forms.Control,
+                                     layName As String, text As String) As bLayoutControlItem
+        Dim lay As New bLayoutControlItem(lLayout, ctrl)
+        lay.Name = layName
+        lay.Text = text
+        lLayout.Root.AddItem(lay)
+        Return lay
+    End Function
+
 End Module
