@@ -134,7 +134,7 @@ Namespace Global.ObneDor.SelneRix.Win
 			' Defaults apply only to new tasks; copies keep the source values.
 			If EditMod = EditMod.Novy Then
 				Porucha.Cmms = True
-				Porucha.TypUdrzby = eTypUdrzby.MimoHaldy
+				Porucha.TypUdrzby = eTypUdrzby.Neplánovaná
 				Porucha.Kalendar = True
 			End If
 
@@ -205,7 +205,7 @@ Namespace Global.ObneDor.SelneRix.Win
 			Porucha.Zadanie = CType(CInt(BImageComboBoxEditZadanie.EditValue), eTypHlasenia).ToString
 
 			' The equipment is flagged only for an emergency that is not yet completed.
-			Dim lNovaPorucha = ((CInt(BImageComboBoxEditZadanie.EditValue) = Data.eTypHlasenia.Havaria) And
+			Dim lNovaPorucha = ((CInt(BImageComboBoxEditZadanie.EditValue) = EcoSun.Data.eTypHlasenia.Havária) And
 													Not Porucha.Dokoncene)
 
 			' Requires equipment to be set on the task.
