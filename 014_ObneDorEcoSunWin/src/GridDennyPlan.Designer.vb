@@ -57,7 +57,7 @@ Partial Class GridDennyPlan
         Me.PanelGridDennyPlan.filteringUIContext = Nothing
         Me.PanelGridDennyPlan.FormatColumnsDict = Nothing
         Me.PanelGridDennyPlan.GridID = Nothing
-        Me.PanelGridDennyPlan.GridStatusBar = ObneDor.Fw.Win.GridStatusBar.Nezobrazen
+        Me.PanelGridDennyPlan.GridStatusBar = ObneDor.Fw.Win.Moznosti.Skryt
         Me.PanelGridDennyPlan.IsLinqDatasource = False
         Me.PanelGridDennyPlan.jePrezeraciMod = False
         Me.PanelGridDennyPlan.LinqIFSource = Nothing

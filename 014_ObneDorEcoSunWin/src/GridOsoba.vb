@@ -104,7 +104,7 @@ Public Class GridOsoba
         End If
 
         If DirectCast(Me.AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.Pravnik Or DirectCast(Me.AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.Bukna Then
-            Me.Text = DirectCast(Me.AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(Me.Text, Konstanty.STR_Kontakty)
+            Me.Text = DirectCast(Me.AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(Me.Text, EcoSun.Data.Konstanty.STR_Kontakty)
         End If
 
 

@@ -43,7 +43,7 @@ Public Class GridPlanovanieUdrzby
 
         ' Lists only tasks marked Cmms whose maintenance type is Plany; the type is bound through
         ' the ? placeholder.
-        MainCollection = New XPServerCollectionSourceSun(UnitOfWork, GetType(tUloha), DevExpress.Data.Filtering.CriteriaOperator.Parse("Cmms = True And TypUdrzby = ?", eTypUdrzby.Plany), False)
+        MainCollection = New XPServerCollectionSourceSun(UnitOfWork, GetType(tUloha), DevExpress.Data.Filtering.CriteriaOperator.Parse("Cmms = True And TypUdrzby = ?", eTypUdrzby.Plánovaná), False)
         uPanelGridPoruchy.InitAsParent(MainCollection, GetType(EditPlanovanieUdrzby), AplikaciaWin, False, False)
 
     End Sub

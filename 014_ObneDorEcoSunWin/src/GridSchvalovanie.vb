@@ -87,7 +87,7 @@ Public Class GridSchvalovanie
         If Not RadPripad Is Nothing Then
             ' An exported case locks the settlement sheet panel: editing, deleting and adding are
             ' all turned off.
-            If RadPripad.Export = enumExport.Áno Then
+            If RadPripad.Export = enumExport.Exportované Then
                 UPanelGridLikvidacnyList1.PovolitEditTlacitka(False)
                 UPanelGridLikvidacnyList1.OpravaDisabled = True
                 UPanelGridLikvidacnyList1.VymazDisabled = True

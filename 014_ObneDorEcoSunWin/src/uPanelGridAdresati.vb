@@ -41,7 +41,7 @@ Partial Public Class uPanelGridAdresati
     Private Sub PoslatMailing(ByVal komu As ePoslatMailing)
         'panel mailing, tak subclassujeme na tDistribucnyZoznam
         If Rezim = ePanelRezim.Vyber Then ParentObject = ParentPanel.GridControl.MainView.GetRow(DirectCast(ParentPanel.GridControl.MainView, DevExpress.XtraGrid.Views.Grid.GridView).FocusedRowHandle)
-        If CType(ParentObject, tDistribucnyZoznam).TypDz = EcoSun.Data.eTypDZ.Mailing Then
+        If CType(ParentObject, tDistribucnyZoznam).TypDz = EcoSun.Data.eTypDZ.Mail Then
             PosliMailDZ(False)
         Else
             PosliHromadnuSms(CType(ParentObject, tDistribucnyZoznam))
