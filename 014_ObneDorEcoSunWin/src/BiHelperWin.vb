@@ -46,7 +46,7 @@ Public Class BiHelperWin
         If Not PreverObjekt() Then Exit Sub
 
         ' A combined report has no single SQL command, so the raw-data view is refused for it.
-        If BiPrehlad.Typ = eTypBiPrehladu.Zdruzeny Then
+        If BiPrehlad.Typ = eBiPrehladTyp.Zdruzeny Then
             Info.Vystraha(My.Resources.Resources.BiZdruzeneBezNahladu)
             Exit Sub
         End If
@@ -172,7 +172,7 @@ Public Class BiHelperWin
         If Not PreverObjekt() Then Return Nothing
 
         ' The pivot takes one RawDataTable, so combined reports are refused here.
-        If BiPrehlad.Typ = eTypBiPrehladu.Zdruzeny Then
+        If BiPrehlad.Typ = eBiPrehladTyp.Zdruzeny Then
             Info.Vystraha(My.Resources.Resources.BiZdruzeneBezAnalyzy)
             Return Nothing
         End If
@@ -198,7 +198,7 @@ Public Class BiHelperWin
         odashhelper.ZoznamDataSource = New Dictionary(Of String, DashboardSQLDataSource)
         ' A combined report gets one data source per sub-report. Dictionary.Add throws if two
         ' sub-reports share the same BiNazovPreDashboard.
-        If BiPrehlad.Typ = eTypBiPrehladu.Zdruzeny Then
+        If BiPrehlad.Typ = eBiPrehladTyp.Zdruzeny Then
             For Each oprehl As tBiZdruzenyPrehlad In BiPrehlad.Prehlady
                 odashhelper.ZoznamDataSource.Add(oprehl.BiPrehlad.BiNazovPreDashboard, New DashboardSQLDataSource With {.DataSource = oprehl.BiPrehlad.RawDataTable, .Nazov = oprehl.BiPrehlad.BiNazovPreDashboard, .Tabulka = oprehl.BiPrehlad.Tabulka})
             Next
@@ -275,7 +275,7 @@ Public Class BiHelperWin
 
         End If
         ' Each sub-report writes its own file using its own CsvSubor or XmlSubor.
-        If BiPrehlad.Typ = eTypBiPrehladu.Zdruzeny Then
+        If BiPrehlad.Typ = eBiPrehladTyp.Zdruzeny Then
             For Each prehlobj As tBiZdruzenyPrehlad In BiPrehlad.Prehlady
                 ZapisSubor(prehlobj.BiPrehlad, format, ZobrazitPoVytvoreni)
             Next
@@ -310,7 +310,7 @@ Public Class BiHelperWin
         ' local file is written.
         If Not prehlad.CsvPripojenieFTP Is Nothing Then
             Dim FTP As New PrenosFTP(prehlad.CsvPripojenieFTP)
-            FTP.UploadFile(pfilecinfo)
+            FTP.UploadFile(pfilecinfo, Nothing)
         End If
 
     End Sub
@@ -331,7 +331,7 @@ Public Class BiHelperWin
 
         If Not prehlad.XmlPripojenieFTP Is Nothing Then
             Dim FTP As New PrenosFTP(prehlad.XmlPripojenieFTP)
-            FTP.UploadFile(pfilecinfo)
+            FTP.UploadFile(pfilecinfo, Nothing)
         End If
 
     End Sub
@@ -405,7 +405,7 @@ Public Class BiHelperWin
         Dim lTables As New DataSet
         ' A combined report puts all its sub-report tables into one DataSet; otherwise only the
         ' passed report's table goes in.
-        If BiPrehlad.Typ = eTypBiPrehladu.Zdruzeny Then
+        If BiPrehlad.Typ = eBiPrehladTyp.Zdruzeny Then
             For Each oprehlad As tBiZdruzenyPrehlad In BiPrehlad.Prehlady
                 lTables.Tables.Add(oprehlad.BiPrehlad.RawDataTable)
             Next
@@ -429,7 +429,7 @@ Public Class BiHelperWin
         Dim oagz As AkoZapnutGridove = New AkoZapnutGridove(eAkeZaznamyGridu.Samostatny_list, True, True)
         Dim oparamTlac As TlacakParametreEcoSun = New TlacakParametreEcoSun(owww, oAplikaciaWin)
         Dim AnalzyTlacak As New TlacakObjektBI(oparamTlac, StartNodeTlaci, If(oparam, Nothing)?.AkuVlastnuZostavu, oAplikaciaWin)
-        AnalzyTlacak.pridajRiadok(String.Concat("BI_", lBiPrehlad.Typ.ToString, "_", lBiPrehlad.Cislo.ToString), String.Concat(lBiPrehlad.Popis, " [", lBiPrehlad.Cislo.ToString, "]"), StartNodeTlaci + lBiPrehlad.Typ, StartNodeTlaci, GetType(TlacakBI), GetType(TlacakEcoSunZGridu), oagz, GetType(uPanelGrid))
+        AnalzyTlacak.pridajRiadok(String.Concat("BI_", lBiPrehlad.Typ.ToString, "_", lBiPrehlad.Cislo.ToString), String.Concat(lBiPrehlad.Popis, " [", lBiPrehlad.Cislo.ToString, "]"), StartNodeTlaci + lBiPrehlad.Typ, StartNodeTlaci, GetType(TlacakBI), GetType(TlacakEcoSunZGridu), oagz, GetType(uPanelGrid), False, 2)
         AnalzyTlacak.OtvorNodeCisloAktualne = StartNodeTlaci + lBiPrehlad.Typ
         Dim oform As New TlacakForm(oAplikaciaWin, AnalzyTlacak)
         oform.Text = BiPrehlad.CisloPopis
@@ -454,7 +454,7 @@ Public Class BiHelperWin
         Info.Wait("Otvaram subor", BiPrehlad.Popis)
         Dim pole() As ZoznamBIStru = Nothing
         Dim ojedenstlpec As ZoznamBIStru
-        If BiPrehlad.Typ = eTypBiPrehladu.Zdruzeny Then
+        If BiPrehlad.Typ = eBiPrehladTyp.Zdruzeny Then
             For Each prehlobj As tBiZdruzenyPrehlad In BiPrehlad.Prehlady
                 ojedenstlpec.oDataTable = prehlobj.BiPrehlad.RawDataTable
                 ojedenstlpec.Nazov = DajNazovPlainXls(prehlobj.BiPrehlad)
@@ -481,7 +481,7 @@ Public Class BiHelperWin
         Info.Wait(My.Resources.Resources.BiOtvaramSubor, BiPrehlad.Popis)
         AplikaciaWin.MainForm.SuspendTimers()
 
-        If BiPrehlad.Typ = eTypBiPrehladu.Zdruzeny Then
+        If BiPrehlad.Typ = eBiPrehladTyp.Zdruzeny Then
             For Each prehlobj As tBiZdruzenyPrehlad In BiPrehlad.Prehlady
                 ZapisJSON(prehlobj.BiPrehlad, ZobrazitPoVytvoreni)
             Next
