@@ -199,7 +199,7 @@ Partial Class uPanelGridObsluhaUTZ
         '
         Me.BarButtonItemPridatOsobu.Caption = "Pridať osobu"
         Me.BarButtonItemPridatOsobu.Id = 85
-        Me.BarButtonItemPridatOsobu.ImageOptions.Image = My.Resources.Resources.Members_Add
+        Me.BarButtonItemPridatOsobu.ImageOptions.Image = Global.ObneDor.EcoSun.Win.My.Resources.Resources.Members_Add
         Me.BarButtonItemPridatOsobu.Name = "BarButtonItemPridatOsobu"
         Me.BarButtonItemPridatOsobu.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
         '
