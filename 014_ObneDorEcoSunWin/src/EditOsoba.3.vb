@@ -236,7 +236,7 @@ Partial Public Class EditOsoba
         UPanelAdresy.InitAsChildEdit(EditObject, NameOf(tOsoba.Adresy), Nothing, AplikaciaWin, True, Nothing, True)
         UPanelGridFilePrilohy.InitAsChildEdit(EditObject, tOsoba.Fields.Prilohy.PropertyName, Nothing, AplikaciaWin, True, Nothing, True)
         UPanelCisla.InitAsChildEdit(EditObject, NameOf(tOsoba.KomunikacnyZoznam), Nothing, AplikaciaWin, True, Nothing, True)
-        UPanelGridPracZarad.InitAsChildEdit(EditObject, tOsoba.Fields.PracaZaradenie.PropertyName, Nothing, AplikaciaWin, True, Nothing, True)
+        UPanelGridPracZarad.InitAsChildEdit(EditObject, NameOf(tOsoba.PracaZaradenie), Nothing, AplikaciaWin, True, Nothing, True)
         UPanelOsvedcenieOsoba.InitAsChildEdit(EditObject, tOsoba.Fields.OsvedcenieOsoba.PropertyName, Nothing, AplikaciaWin, True, Nothing, True)
 
         ' The title is taken from CeleMeno when this runs, and name edits made later do not change

@@ -143,8 +143,8 @@ Partial Public Class EditOsoba
         ' Or evaluates both flags. In either mode the labels are rewritten through DajTextPravnik
         ' and the two ZaSlobodna items become visible.
         If AplikaciaData.SpolocneAppData.Pravnik Or AplikaciaData.SpolocneAppData.Bukna Then
-            LayoutControlItem20.Text = AplikaciaData.DajTextPravnik(LayoutControlItem20.Text, EcoSun.Data.Konstanty.STR_Klient)
-            GroupHlavna.Text = AplikaciaData.DajTextPravnik(GroupHlavna.Text, EcoSun.Data.Konstanty.STR_Kontakt)
+            LayoutControlItem20.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(LayoutControlItem20.Text, EcoSun.Data.Konstanty.STR_Klient)
+            GroupHlavna.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(GroupHlavna.Text, EcoSun.Data.Konstanty.STR_Kontakt)
 
             LayoutControlItemPriezZaSlobodna.Visibility = LayoutVisibility.Always
             LayoutControlItemMenoZaSlobodna.Visibility = LayoutVisibility.Always
@@ -226,7 +226,7 @@ Partial Public Class EditOsoba
 
         ' The title is the base text followed by each filled object name. With organisation "A"
         ' and premises "B", " / A / B" is appended.
-        Me.Text = AplikaciaData.DajTextPravnik(Me.Text, EcoSun.Data.Konstanty.STR_Kontakt)
+        Me.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(Me.Text, EcoSun.Data.Konstanty.STR_Kontakt)
 
         If DataSpolFun.MaHodnotu(BGridLookUpEditOrganizacia.EditValue) Then
             Dim lOrg As tOrganizacia = BGridLookUpEditOrganizacia.EditValue

@@ -512,7 +512,7 @@ Public Class EditPenaznyDennikBaseOld
     Private Sub NastavSaldo()
         Me.BindingContext(Me.BindingColPol).EndCurrentEdit()
         ' Posting is allowed when the item has no predkontácia or its setting is not NeZapisovat.
-        Dim Zapisat As Boolean = Me.EditObjectPol.PredkontaciaPU Is Nothing OrElse Me.EditObjectPol.PredkontaciaPU.ZapisDoNorritec <> eSaldoPolTyp.NeZapisovat
+        Dim Zapisat As Boolean = Me.EditObjectPol.PredkontaciaPU Is Nothing OrElse Me.EditObjectPol.PredkontaciaPU.ZapisDoNorritec <> eSaldoPolTyp.Žiadny
         Me.pBTextEditVS.Enabled = Zapisat
         ' The button also stays enabled for an item that already has a Saldo, even when posting is
         ' not allowed.
@@ -520,7 +520,7 @@ Public Class EditPenaznyDennikBaseOld
         If Me.pbtnZapisatDoNorritec.Enabled And Not Me.EditObjectPol.PredkontaciaPU Is Nothing And Me.EditObjectPol.Saldo Is Nothing Then
             ' In this branch ZapisDoNorritec is never NeZapisovat, so this is always False. Enter
             ' stops on the button instead of moving on.
-            Me.pbtnZapisatDoNorritec.EnterMoveNextControl = Me.EditObjectPol.PredkontaciaPU.ZapisDoNorritec = eSaldoPolTyp.NeZapisovat
+            Me.pbtnZapisatDoNorritec.EnterMoveNextControl = Me.EditObjectPol.PredkontaciaPU.ZapisDoNorritec = eSaldoPolTyp.Žiadny
 
         Else
             Me.pbtnZapisatDoNorritec.EnterMoveNextControl = True
@@ -608,11 +608,11 @@ Public Class EditPenaznyDennikBaseOld
             Dim nDphPV As eDphPV
             Select Case Me.EditObjectPol.DennikDoklad.PV
                 Case ePoklPohyb.Príjem
-                    nDphPV = eDphPV.CislovkaPrijem
+                    nDphPV = eDphPV.Daň_na_výstupe
                 Case ePoklPohyb.Výdaj
-                    nDphPV = eDphPV.CislovkaVydaj
-                Case ePoklPohyb.Storno
-                    nDphPV = eDphPV.CiselnikNeuctuje
+                    nDphPV = eDphPV.Daň_na_vstupe
+                Case ePoklPohyb.Nič
+                    nDphPV = Nothing
 
             End Select
             If Me.Loaded Then

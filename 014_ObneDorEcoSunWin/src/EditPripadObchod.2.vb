@@ -217,7 +217,7 @@ Partial Public Class EditPripadObchod
     ''' </summary>
     Public Overrides Sub NastavOpravneniaOpravaNovy()
         ' CType throws if EditObject is not a tPripad.
-        If CType(Me.EditObject, tPripad).Typ = eTypPripadu.Pripad Then
+        If CType(Me.EditObject, tPripad).Typ = eTypPripadu.Obchod Then
             MyBase.NastavOpravneniaOpravaNovy()
         End If
     End Sub

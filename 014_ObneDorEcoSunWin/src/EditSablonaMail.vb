@@ -185,7 +185,7 @@ Public Class EditSablonaMail
 
                 BLayoutControlItemStavOD.Enabled = False
                 Dim Krit As CriteriaOperator = Nothing
-                Dim enumDok As eTypPripadu = eTypPripadu.Debug
+                Dim enumDok As eTypPripadu = eTypPripadu.Nič
                 ' Each agenda is mapped to the eTypPripadu member with the same name. If no name
                 ' matches, TryParse sets enumDok to the zero value of eTypPripadu, not to Debug.
                 [Enum].TryParse(Of eTypPripadu)(pAgenda.ToString, enumDok)

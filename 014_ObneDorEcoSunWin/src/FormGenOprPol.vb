@@ -73,8 +73,8 @@ Public Class FormGenOprPol
         End If
 
         'spravna volba a konkretne cislo faktury
-        If RadioButtonFaktura.Checked = True AndAlso (IsEmpty(BTextEditCisloFa1.Text) _
-                                                      Or IsEmpty(BTextEditCisloFa2.Text) _
+        If RadioButtonFaktura.Checked = True AndAlso (BTextEditCisloFa1.Text.IsEmpty _
+                                                      Or BTextEditCisloFa2.Text.IsEmpty _
                                                       Or Not Integer.TryParse(BTextEditCisloFa1.Text, Nothing) _
                                                       Or Not Integer.TryParse(BTextEditCisloFa2.Text, Nothing)) Then
             ' Both invoice numbers must parse as Integer. No ordering between them is checked.
@@ -107,7 +107,7 @@ Public Class FormGenOprPol
         End If
 
         'cislo dokladu
-        If IsEmpty(BTextEditCisloDokladu.Text) Or Not Integer.TryParse(BTextEditCisloDokladu.Text, Nothing) Then
+        If BTextEditCisloDokladu.Text.IsEmpty Or Not Integer.TryParse(BTextEditCisloDokladu.Text, Nothing) Then
             Fw.Win.Info.Vystraha(New String() {"Nesprávne zadané číslo dokladu."})
             Return
         End If

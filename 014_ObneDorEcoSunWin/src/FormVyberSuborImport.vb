@@ -42,7 +42,7 @@ Public Class FormVyberSuborImport
 
     Private Sub BButtonEditAdresar_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles BButtonEditAdresar.ButtonClick
         Dim ldlg = New OpenFileDialog()
-        ldlg.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments.AddBs
+        ldlg.InitialDirectory = Retazce.AddBs(My.Computer.FileSystem.SpecialDirectories.MyDocuments)
         ldlg.Filter = "Dátové súbory exportu (*.db)|*.db"
 
         ldlg.FilterIndex = 1

@@ -145,7 +145,7 @@ Partial Class GridKampan
         Me.UPanelGridKampane.SchovavatZalozku = True
         Me.UPanelGridKampane.Size = New System.Drawing.Size(774, 325)
         Me.UPanelGridKampane.TabIndex = 4
-        Me.UPanelGridKampane.Typ = ObneDor.EcoSun.Data.eTypPripadu.Objednavka
+        Me.UPanelGridKampane.Typ = ObneDor.EcoSun.Data.eTypPripadu.Kampan
         Me.UPanelGridKampane.Uow = Nothing
         '
         'Root

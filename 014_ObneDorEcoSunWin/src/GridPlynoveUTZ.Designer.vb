@@ -159,7 +159,7 @@ Partial Class GridPlynoveUTZ
         Me.UPanelGridZariadenieUTZ.filteringUIContext = Nothing
         Me.UPanelGridZariadenieUTZ.FormatColumnsDict = Nothing
         Me.UPanelGridZariadenieUTZ.GridID = Nothing
-        Me.UPanelGridZariadenieUTZ.GridStatusBar = ObneDor.Fw.GridStatusBarEnum.SingleOIDSelect
+        Me.UPanelGridZariadenieUTZ.GridStatusBar = ObneDor.Fw.Win.Moznosti.Predvolene
         Me.UPanelGridZariadenieUTZ.IsLinqDatasource = False
         Me.UPanelGridZariadenieUTZ.jePrezeraciMod = False
         Me.UPanelGridZariadenieUTZ.LinqIFSource = Nothing

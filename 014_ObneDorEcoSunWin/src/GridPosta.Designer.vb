@@ -85,7 +85,7 @@ Partial Class GridPosta
         Me.UPanelGridUlohy.oAplikaciaWin = Nothing
         Me.UPanelGridUlohy.PivotForm = Nothing
         Me.UPanelGridUlohy.SchovavatTooBar = False
-        Me.UPanelGridUlohy.Typ = ObneDor.EcoSun.Data.eTypPripadu.Googleho
+        Me.UPanelGridUlohy.Typ = ObneDor.EcoSun.Data.eTypPripadu.Nič
         Me.UPanelGridUlohy.Uow = Nothing
         '
         'UPanelPrilohy

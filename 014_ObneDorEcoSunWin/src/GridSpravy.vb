@@ -65,7 +65,7 @@ Public Class GridSpravy
         Dim coreCursor = System.Windows.Forms.Cursor.Current
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
-        Fw.Win.ModuleSuspendDrawing.SuspendDrawing(Me)
+        Fw.Win.SuspendControlDrawing.SuspendDrawing(Me)
         Me.UPanelGridSprava1.oAplikaciaData = Me.AplikaciaData
 
         Dim uow As New EcoSun.Data.UnitOfWorkEcoSun(AplikaciaData)
@@ -91,7 +91,7 @@ Public Class GridSpravy
         Me.hlavneOkno = ObneDor.Fw.Win.AplikaciaWin.MainForm
         NastavFocus()
 
-        Fw.Win.ModuleSuspendDrawing.ResumeDrawing(Me)
+        Fw.Win.SuspendControlDrawing.ResumeDrawing(Me)
         Cursor.Current = coreCursor
 
         ' When no record is given, Popis is Nothing and the placeholder stays empty.

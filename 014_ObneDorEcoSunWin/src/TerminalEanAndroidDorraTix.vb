@@ -172,17 +172,17 @@ Partial Public Class TerminalEanAndroidDorraTix
 
             ' Each listed type is exported only when its terminal setting is on. Types not
             ' listed here are always exported.
-            If vTyp = eTypPripadu.P Then
+            If vTyp = eTypPripadu.Obchod Then
                 If vObchodnePripady = False Then Continue For
-            ElseIf vTyp = eTypPripadu.S Then
+            ElseIf vTyp = eTypPripadu.Projekt Then
                 If vProjekty = False Then Continue For
-            ElseIf vTyp = eTypPripadu.SP Then
+            ElseIf vTyp = eTypPripadu.Servis Then
                 If vServisnePripady = False Then Continue For
-            ElseIf vTyp = eTypPripadu.Z Then
+            ElseIf vTyp = eTypPripadu.Zákazka Then
                 If vZakazky = False Then Continue For
-            ElseIf vTyp = eTypPripadu.RK Then
+            ElseIf vTyp = eTypPripadu.Reklamácia Then
                 If vReklamacie = False Then Continue For
-            ElseIf vTyp = eTypPripadu.Schvali Then
+            ElseIf vTyp = eTypPripadu.Schvaľovanie Then
                 If vSchvaliPripady = False Then Continue For
             End If
 

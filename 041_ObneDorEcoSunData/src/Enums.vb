@@ -506,6 +506,8 @@ Public Enum EnumTypPartnera
     ''' Nezaradený at 100 has only an English description, unlike the members above it.
     ''' </summary>
     <ObneDor.Fw.Data.DescriptionEN("Omited")> Nezaradený = 100
+    ' Code "Z" of the AldeRix partner import (AldeRixImportOrganizacii).
+    <ObneDor.Fw.Data.DescriptionEN("Source")> <System.ComponentModel.Description("Zdroj")> Zdroj = 101
 End Enum
 
 Public Enum EnumTypViazaciehoProstriedku

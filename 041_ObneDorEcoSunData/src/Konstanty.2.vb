@@ -590,6 +590,9 @@ Public Enum eTypPripadu
     Ponuka = 6
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Servis - školenie")> <ObneDor.Fw.Data.DescriptionEn("Service - training")>
     ServisSkoleni = 7
+    ' Marketing campaigns (GridKampan lists the cases of this kind).
+    <System.ComponentModel.Description("Kampaň")> <ObneDor.Fw.Data.DescriptionEn("Campaign")>
+    Kampan = 8
 End Enum
 
 

@@ -12,4 +12,6 @@ Public Enum eWfsStav
     <DescriptionEN("Completed")> Ukončené = 4
     ' A name other files use for the member above.
     Neuspech = Zamietnuté
+    ' Set up, approval not started (GridWfsPrijate lists the verified ones in this state).
+    Nastaveny = Nezahájené
 End Enum

@@ -14,4 +14,6 @@ Public Enum eWfsStavOverenia
     NaOverenie = Prebieha
     Overeny = Overené
     Zamietnuty = Zamietnuté
+    ' Not verified yet (WfsHelper: a new supplier organisation's workflow).
+    Neoverena = Nezahájené
 End Enum

@@ -9,4 +9,7 @@ Public Enum eWfsStavZaznamu
     <DescriptionEN("Rejected")> Zamietnuté = 2
     <DescriptionEN("Held")> Pozdržané = 3
     <DescriptionEN("In progress")> Prebieha = 5
+    ' Names WfsHelper uses: not sent to approval yet / sent to approval.
+    Nastaveny = Žiadny
+    PosleNaSchvalenie = Prebieha
 End Enum

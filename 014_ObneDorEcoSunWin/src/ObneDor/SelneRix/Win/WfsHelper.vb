@@ -260,7 +260,7 @@ Namespace Global.ObneDor.SelneRix.Win
                     Wfs.Organizacia = Uow.FindObjectByOid(Of tOrganizacia)(Zaznam.Oid, False)
                     ' Only suppliers get Typ here. Other records get it later in
                     ' NastavDalsieUdajePreWfs.
-                    Wfs.Typ = Uow.FindObject(Of tWfsTyp)(CriteriaOperator.Parse($"{NameOf(tWfsTyp.Agenda)} = ?", eWfsAgenda.DodavatelOrg))
+                    Wfs.Typ = Uow.FindObject(Of tWfsTyp)(CriteriaOperator.Parse($"{NameOf(tWfsTyp.Agenda)} = ?", eWfsAgenda.Organizácie))
                     Wfs.StavOverenia = eWfsStavOverenia.Neoverena
                 End If
                 Wfs.Popis = String.Format("{0} - {1}", Zaznam.NazovTabulky(eTypSlova.Normalne), Zaznam.LogString)
@@ -399,7 +399,7 @@ Namespace Global.ObneDor.SelneRix.Win
                     ' Picks the valid definition of this type with the highest NadSumu not above
                     ' Suma. Thresholds 0, 1000 and 5000 with Suma 3200 choose 1000. A Suma below
                     ' every threshold finds nothing, and the next line throws.
-                    Wfs.Definicia = Wfs.Uow.Query(Of tWfsDefinicia).Where(Function(d) d.Typ = Me.Wfs.Typ AndAlso d.Neplatna = False AndAlso d.NadSumu <= Me.Wfs.Suma).OrderBy(Function(d) d.NadSumu).LastOrDefault()
+                    Wfs.Definicia = Wfs.Uow.Query(Of tWfsDefinicia).Where(Function(d) d.Typ Is Me.Wfs.Typ AndAlso d.Neplatna = False AndAlso d.NadSumu <= Me.Wfs.Suma).OrderBy(Function(d) d.NadSumu).LastOrDefault()
                 End If
                 If Wfs.Definicia Is Nothing Then Throw New Exception(GlobalDataError.VlastneErrory.ZobrazPozorNamiestoErrorASchovajStacktrace & String.Format("Pre typ schvaľovania '{0}' neexistuje žiadna aktívna definícia/schéma (tWfsDefinicia).", Wfs.Typ.Nazov))
 
@@ -420,9 +420,9 @@ Namespace Global.ObneDor.SelneRix.Win
                 Wfs.Typ = DajWfsTyp(e)
                 ' An explicitly chosen definition must belong to the e-invoice agenda. This is
                 ' checked before any amount-based choice.
-                If Wfs.Definicia IsNot Nothing AndAlso (Wfs.Definicia.Typ Is Nothing OrElse Not (Wfs.Definicia.Typ.Agenda = e.WfsAgenda)) Then Throw New Exception(Fw.Data.GlobalDataError.VlastneErrory.ZobrazPozorNamiestoErrorASchovajStacktrace & "Vybraná schéma schvaľovania nie je určená pre agendu eFaktúry došlé.")
+                If Wfs.Definicia IsNot Nothing AndAlso (Wfs.Definicia.Typ Is Nothing OrElse Not (Wfs.Definicia.Typ.Agenda = e.Agenda)) Then Throw New Exception(Fw.Data.GlobalDataError.VlastneErrory.ZobrazPozorNamiestoErrorASchovajStacktrace & "Vybraná schéma schvaľovania nie je určená pre agendu eFaktúry došlé.")
                 If Wfs.Definicia Is Nothing Then
-                    Wfs.Definicia = Wfs.Uow.Query(Of tWfsDefinicia).Where(Function(d) d.Typ = Me.Wfs.Typ AndAlso d.Neplatna = False AndAlso d.NadSumu <= Me.Wfs.Suma).OrderBy(Function(d) d.NadSumu).LastOrDefault()
+                    Wfs.Definicia = Wfs.Uow.Query(Of tWfsDefinicia).Where(Function(d) d.Typ Is Me.Wfs.Typ AndAlso d.Neplatna = False AndAlso d.NadSumu <= Me.Wfs.Suma).OrderBy(Function(d) d.NadSumu).LastOrDefault()
                 End If
                 If Wfs.Definicia Is Nothing Then Throw New Exception(Fw.Data.GlobalDataError.VlastneErrory.ZobrazPozorNamiestoErrorASchovajStacktrace & String.Format("Pre typ schvaľovania '{0}' neexistuje žiadna aktívna definícia/schéma (tWfsDefinicia).", Wfs.Typ.Nazov))
 
@@ -465,7 +465,7 @@ Namespace Global.ObneDor.SelneRix.Win
                 ' Suma is not assigned in this branch, so thresholds are compared with whatever
                 ' Suma already holds.
                 If Wfs.Definicia Is Nothing Then
-                    Wfs.Definicia = Wfs.Uow.Query(Of tWfsDefinicia).Where(Function(d) d.Typ = Me.Wfs.Typ AndAlso d.Neplatna = False AndAlso d.NadSumu <= Me.Wfs.Suma).OrderBy(Function(d) d.NadSumu).LastOrDefault()
+                    Wfs.Definicia = Wfs.Uow.Query(Of tWfsDefinicia).Where(Function(d) d.Typ Is Me.Wfs.Typ AndAlso d.Neplatna = False AndAlso d.NadSumu <= Me.Wfs.Suma).OrderBy(Function(d) d.NadSumu).LastOrDefault()
                 End If
             End If
         End Sub
@@ -498,7 +498,7 @@ Namespace Global.ObneDor.SelneRix.Win
                 Dim trochaMagie As tWfsTyp = ADE.Nastavenia.GlobalOasis.eFakturaTypSchvalovania
                 If trochaMagie IsNot Nothing Then
                     typ = Wfs.Uow.GetObjectByKey(Of tWfsTyp)(trochaMagie.Oid)
-                    If typ Is Nothing OrElse typ.Agenda <> eWfsAgenda.FakturaPrijata Then
+                    If typ Is Nothing OrElse typ.Agenda <> eWfsAgenda.eFaktúryDošlé Then
                         Throw New Exception(Fw.Data.GlobalDataError.VlastneErrory.ZobrazPozorNamiestoErrorASchovajStacktrace & "Predvolený typ schvaľovania eFaktúr nie je dostupný alebo nie je určený pre agendu eFaktúry došlé.")
                     End If
                 End If
