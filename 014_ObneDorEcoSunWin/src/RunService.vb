@@ -222,7 +222,7 @@ Public Class RunService
         ServiceLogFile = "CRM_" & "-rPOHLVFP".Substring(1) & "_AktOasis_Log.txt"
         Dim status As String = "OK"
 
-        ImportPohladavok = New ImportEkonDataOASIS(lappdata, ImportEkonDataOASIS.eAkoStart.ImportItemu)
+        ImportPohladavok = New ImportEkonDataOASIS(lappdata, ImportEkonDataOASIS.eAkoStart.zVonka)
         Dim SqlDataHelper As New SqlDataHelper(lappdata)
         GetLogWriter(lappdata, SqlDataHelper.SQLType.ToString, MLString.ml_string(2419, "Aktualizácia pohľadávok a obratu (P)"))
         Try
@@ -743,7 +743,7 @@ Public Class RunService
 
                 ' Attachments are written to disk from their database Data below; any other
                 ' storage type stops the job before an invoice is touched.
-                If UOW.AplikaciaDataEcoSun.NastaveniaFw.Global.PrilohyUloziskoTyp <> AplikaciaData.eUlozisko.DB Then
+                If UOW.AplikaciaDataEcoSun.NastaveniaFw.Global.PrilohyUloziskoTyp <> eUloziskoTyp.DB Then
                     LogPrikazovehoRiadka.Chyba("Podpisovanie nepodporuje nastavený typ úložiska príloh.")
                     status = String.Format("{0} | ERROR - nastavenia ukladania priloh boli zmenene", Now)
                     ZapisLog(status)
@@ -835,7 +835,7 @@ Public Class RunService
                         maxerr.Uow = UOW
                         maxerr.oAplikaciaData = UOW.AplikaciaData
                         maxerr.oAplikaciaWin = New AplikaciaWinEcoSun(UOW.AplikaciaDataEcoSun, New SpolocneAppWinEcoSun(), Nothing)
-                        maxerr.NahradnyTypPreTlacak = GetType(uPanelGridVe).Name
+                        maxerr.NahradnyTypPreTlacak = "uPanelGridVe"
                         If fa.Mena Is Nothing Then
                             maxerr.defVolbaTlacak = FakturaTlacakFV.PDFFaktura
                         Else
@@ -1129,7 +1129,7 @@ Public Class RunService
         Finally
             Try
                 ' Counts entries whose sent flag is True.
-                Dim pocetOdoslanych As Integer = sumarList.Count(Function(v) v.Item4)
+                Dim pocetOdoslanych As Integer = sumarList.AsEnumerable().Count(Function(v) v.Item4)
                 LogPrikazovehoRiadka.Info(String.Format("Počet odoslaných faktúr: {0}.", pocetOdoslanych))
                 If neodoslaneInfo.IsNotEmpty Then
                     LogPrikazovehoRiadka.Chyba("Pre časť faktúr sa nenašlo podpísané PDF.")

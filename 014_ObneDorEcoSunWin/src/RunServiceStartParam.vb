@@ -140,48 +140,48 @@ Public Class RunServiceStartParam
                 ' Environment.ExitCode.
                 If Argumenty.Length = 2 Then
                     LogPrikazovehoRiadka.SpustenaMetoda("RunService", "RunBangJooSkenovanie")
-                    Service.RunBangJooSkenovanie(ADE, Argumenty(1))
+                    Service.RunVeldeTroSkenovanie(ADE, Argumenty(1))
                 Else
                     LogPrikazovehoRiadka.Chyba("Funkcia BangJoo očakáva kód pracoviska.")
                 End If
             Case "BJSCANBOXES"
                 If Argumenty.Length = 2 Then
                     LogPrikazovehoRiadka.SpustenaMetoda("RunService", "RunBangJooSkenovanieKrabice")
-                    Service.RunBangJooSkenovanieKrabice(ADE, Argumenty(1))
+                    Service.RunVeldeTroSkenovanieKrabice(ADE, Argumenty(1))
                 Else
                     LogPrikazovehoRiadka.Chyba("Funkcia BangJoo očakáva kód pracoviska.")
                 End If
             Case "BJPREHSTROJBOXES"
                 If Argumenty.Length = 2 Then
                     LogPrikazovehoRiadka.SpustenaMetoda("RunService", "RunBangJooPrehladStrojKrabice")
-                    Service.RunBangJooPrehladStrojKrabice(ADE, Argumenty(1))
+                    Service.RunVeldeTroPrehladStrojKrabice(ADE, Argumenty(1))
                 Else
                     LogPrikazovehoRiadka.Chyba("Funkcia BangJoo očakáva kód pracoviska.")
                 End If
             Case "BJPREHSTROJ"
                 If Argumenty.Length = 2 Then
                     LogPrikazovehoRiadka.SpustenaMetoda("RunService", "RunBangJooPrehladStroj")
-                    Service.RunBangJooPrehladStroj(ADE, Argumenty(1))
+                    Service.RunVeldeTroPrehladStroj(ADE, Argumenty(1))
                 Else
                     LogPrikazovehoRiadka.Chyba("Funkcia BangJoo očakáva kód pracoviska.")
                 End If
             Case "BJPREHODDBOXES"
                 If Argumenty.Length = 2 Then
                     LogPrikazovehoRiadka.SpustenaMetoda("RunService", "RunBangJooPrehladOddelenieKrabice")
-                    Service.RunBangJooPrehladOddelenieKrabice(ADE, Argumenty(1))
+                    Service.RunVeldeTroPrehladOddelenieKrabice(ADE, Argumenty(1))
                 Else
                     LogPrikazovehoRiadka.Chyba("Funkcia BangJoo očakáva kód pracoviska.")
                 End If
             Case "BJPREHODD"
                 If Argumenty.Length = 2 Then
                     LogPrikazovehoRiadka.SpustenaMetoda("RunService", "RunBangJooPrehladOddelenie")
-                    Service.RunBangJooPrehladOddelenie(ADE, Argumenty(1))
+                    Service.RunVeldeTroPrehladOddelenie(ADE, Argumenty(1))
                 Else
                     LogPrikazovehoRiadka.Chyba("Funkcia BangJoo očakáva kód pracoviska.")
                 End If
             Case "TECHMATSKSYNCHRONIZACIA"
                 LogPrikazovehoRiadka.SpustenaMetoda("RunService", "RunTechmatSkSynchronizacia")
-                Service.RunTechmatSkSynchronizacia(ADE)
+                Service.RunDallevioSkSynchronizacia(ADE)
             Case "ABI"
                 ' Index 2 holds the BI report id and index 1 is not read. Argumenty(2) is indexed
                 ' before any length check, so fewer than three elements throw.

@@ -22,7 +22,7 @@ Partial Class TreeObchodnyPripad
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(TreeObchodnyPripad))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelTreePripad1 = New ObneDor.SelneRix.Win.uPanelTreePripadOld()
+        Me.UPanelTreePripad1 = New ObneDor.EcoSun.Win.uPanelTreePripadOld()
         Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -107,7 +107,7 @@ Partial Class TreeObchodnyPripad
 
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents Root As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelTreePripad1 As ObneDor.SelneRix.Win.uPanelTreePripadOld
+    Friend WithEvents UPanelTreePripad1 As ObneDor.EcoSun.Win.uPanelTreePripadOld
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
 
 End Class

@@ -37,11 +37,11 @@ Public Class uPanelGridDokladyCrm
          .Appearance.Options.HighPriority = True
          .Condition = DevExpress.XtraGrid.FormatConditionEnum.Expression
          ' Any kind other than Ponuka falls through to the invoice rule.
-         If DruhDokladuCrm = (DruhDokladuCrm.Ponuka) Then 'Ponuka
-            .Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ?", "Tpoh"), TypDokladuCrm.Ponuka).ToString
+         If DruhDokladuCrm = (DruhDokladuCrm.obj) Then 'Ponuka
+            .Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ?", "Tpoh"), TypDokladuCrm.Od).ToString
             .Appearance.ForeColor = Color.Blue
          Else
-            .Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ?", "Tpoh"), TypDokladuCrm.Faktura).ToString
+            .Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ?", "Tpoh"), TypDokladuCrm.Ve).ToString
             .Appearance.ForeColor = Color.CadetBlue
          End If
          .Appearance.Options.UseForeColor = True

@@ -161,7 +161,7 @@ Public Class ucBjScanGrid
             Select Case Sken.Typ
                 Case tBjScan.eTypScan.Dobry
                     stav(New ValueTuple(Of eTypZmeny, tKarta)(Sken.Smena, Sken.Produkt)).Dobre += 1
-                Case tBjScan.eTypScan.Zmatok
+                Case tBjScan.eTypScan.Chybny
                     stav(New ValueTuple(Of eTypZmeny, tKarta)(Sken.Smena, Sken.Produkt)).Zle += 1
             End Select
             ' Downtime is summed for every scan, whatever its type.
@@ -255,7 +255,7 @@ Public Class ucBjScanGrid
         BGridControlData.DataSource = vysledok
 
         BGridControlSumarny.DataSource = New List(Of BjKrabiceRiadok) From {
-            BjKrabiceSkenovanie.Sumar(vysledok, BjKrabiceTypRiadku.Polozka, "TOTAL")}
+            BjKrabiceSkenovanie.Sumar(vysledok, BjKrabiceTypRiadku.Vyrobok, "TOTAL")}
 
         Dim posledny = skeny.LastOrDefault()
         If posledny IsNot Nothing Then
@@ -263,7 +263,7 @@ Public Class ucBjScanGrid
                 If Not String.IsNullOrEmpty(Pracovisko.TlaciarenID) Then
                     ' In box mode each good scan counts as one box. The day's good scans of the
                     ' same product and shift give the box count.
-                    Dim Pocet As Integer = skeny.Count(Function(x) x.Typ = tBjScan.eTypScan.Dobry AndAlso x.Produkt.Oid = posledny.Produkt.Oid AndAlso x.Smena = posledny.Smena)
+                    Dim Pocet As Integer = skeny.AsEnumerable().Count(Function(x) x.Typ = tBjScan.eTypScan.Dobry AndAlso x.Produkt.Oid = posledny.Produkt.Oid AndAlso x.Smena = posledny.Smena)
                     TlacPoKrabici(posledny, Pocet)
                 End If
             End If
@@ -369,7 +369,7 @@ Public Class ucBjScanGrid
                 e.Appearance.BackColor = Color.Yellow
             Case BjKrabiceTypRiadku.NespravnyScan
                 e.Appearance.BackColor = Color.SpringGreen
-            Case BjKrabiceTypRiadku.Polozka
+            Case BjKrabiceTypRiadku.Vyrobok
                 If TypRiadku.MaRozpis Then
                     e.Appearance.BackColor = Color.LightGoldenrodYellow
                     e.Appearance.FontStyleDelta = System.Drawing.FontStyle.Bold
@@ -449,7 +449,7 @@ Public Class ucBjScanGrid
     Public Sub TlacPriZmeneBalenia(pPlan As tBjPlanVyroby, pPocetKusov As Integer)
         Dim skeny = tBjScan.VratSkenyZaPracovnyDenPracovisko(tBjScan.AktualnyPracovnyDen, Pracovisko)
         Dim smena = ADE.AktualnaSmenaGlobal
-        Dim pocetKrabic As Integer = skeny.Count(Function(x) x.Typ = tBjScan.eTypScan.Dobry AndAlso x.Produkt.Oid = pPlan.Vyrobok.Oid AndAlso x.Smena = smena)
+        Dim pocetKrabic As Integer = skeny.AsEnumerable().Count(Function(x) x.Typ = tBjScan.eTypScan.Dobry AndAlso x.Produkt.Oid = pPlan.Vyrobok.Oid AndAlso x.Smena = smena)
         TlacKrabicu(pPlan, smena, pocetKrabic, pPocetKusov)
     End Sub
 
@@ -550,7 +550,8 @@ Public Class ucBjScanGrid
             p.NazovSuboru = subor.Name
         End If
 
-        MostikyWinEcosun.Instance.MostikFenrevel.SpustiTlacak(AWE, Fw.Win.frmAkcia.eAkcia.TlacPdfDodaciaPodmienka, uPGK, p, Fw.Base.eAplikaciaTyp.VeldeTro)
+        ' 801: the box delivery note (Krabicový dodací list) of the production plan's print tree (TlacakObjektFenrevel).
+        MostikyWinEcosun.Instance.MostikFenrevel.SpustiTlacak(AWE, 801, uPGK, p, Fw.Base.eAplikaciaTyp.VeldeTro)
         ' FileInfo caches file state, so refresh it before callers check Exists on the file the
         ' print tool wrote.
         subor.Refresh()

@@ -917,6 +917,11 @@ Public Class tBjPracovisko
         Lava = 1
         <Description("Pravá")>
         Prava = 2
+        ' Named sides of the scanning workplaces (ucBjScanGrid colours the summary row by them).
+        <Description("IRF")>
+        IRF = 3
+        <Description("AUR")>
+        AUR = 4
     End Enum
 
     Public Overrides ReadOnly Property LogString As String

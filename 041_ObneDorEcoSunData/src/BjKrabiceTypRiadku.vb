@@ -23,4 +23,10 @@ Public Enum BjKrabiceTypRiadku
     ''' vstupuje položka oddelenia a nikdy nevystupuje
     ''' </summary>
     Oddelenie
+
+    ''' <summary>
+    ''' riadok splnenej krabice, riadok nesprávneho skenu (ucBjScanGrid ich farbí)
+    ''' </summary>
+    SplnenaKrabica = 4
+    NespravnyScan = 5
 End Enum

@@ -535,4 +535,9 @@ Public Enum FakturaTlacakFV
     ' The invoice panel's PDF print choice, the default of SpolFunES.AutomatGenerovaniePDF (014): the Slovak invoice,
     ' which DokladPrecislovanie passes as the number 132.
     uPanelGridVVPDF = SK
+    ' Names 014 uses: the invoice of a contract sent by mail (uPanelGridZmluvy: the contract print ZM), the invoice's
+    ' PDF (RunService: the Slovak invoice; the foreign-currency variant's own print is not in this version).
+    EmailZmluva = ZM
+    PDFFaktura = SK
+    PDFFakturaSjednodBezomeni = SK
 End Enum

@@ -690,6 +690,11 @@ Public Class tNastaveniaShopGlobal
         <Description("Vyberať čiastočnú zásuvku (ponechať do nasledujúceho dňa)")>
         <DescriptionEN("Withdraw part of drawer balance (leave balance for next day)")>
         VyberatCiastocnuTrzbu = 2
+
+        ' Set by the system only: parShopUzavierkaDenna takes it out of the picker.
+        <Description("Systémový balík")>
+        <DescriptionEN("System package")>
+        SystemBalik = 3
     End Enum
 
     ''' <summary>

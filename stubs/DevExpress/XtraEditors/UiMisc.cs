@@ -254,7 +254,7 @@ namespace DevExpress.XtraEditors
 }
 namespace DevExpress.XtraPrinting.BarCode
 {
-    public enum QRCodeVersion { AutoVersion = 0 }
+    public enum QRCodeVersion { AutoVersion = 0, Version1 = 1 }
     public abstract partial class BarCodeGeneratorBase { }
     public partial class QRCodeGenerator : BarCodeGeneratorBase { public QRCodeVersion Version { get; set; } }
 }

@@ -15,7 +15,7 @@ Partial Public Class EditPripadServis
     ''' </summary>
     Private Sub InitProperties()
 
-        TypLayout = eEditPripadLayout.servis
+        TypLayout = CStr(CInt(EcoSun.Data.eTypPripadu.Servis))
         pBGridLookUpEditOrganizacia = BGridLookUpEditOrganizacia
         pBSearchLookUpEditPartner = BSearchLookUpEditPartner
         pBTextEditCislo = BTextEditCislo

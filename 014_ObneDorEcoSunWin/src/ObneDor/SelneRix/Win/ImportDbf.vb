@@ -37,9 +37,9 @@ Public Class ImportDbf
 
         ' The stored folder is replaced only when both it and the environment's path are
         ' non-empty; the change stays in uow until a commit.
-        If Not String.IsNullOrEmpty(hodnota.VfpSelneRixAdresar) Then
+        If Not String.IsNullOrEmpty(hodnota.VfpEcoSunAdresar) Then
             If Not String.IsNullOrEmpty(Me.AplikaciaData.AktualneDatoveProstredie.VFPPath) Then
-                hodnota.VfpSelneRixAdresar = Me.AplikaciaData.AktualneDatoveProstredie.VFPPath
+                hodnota.VfpEcoSunAdresar = Me.AplikaciaData.AktualneDatoveProstredie.VFPPath
             End If
         End If
     End Sub
@@ -48,7 +48,7 @@ Public Class ImportDbf
         ' Writes the folder change from load before the import starts.
         uow.CommitChanges()
 
-        Dim imp As New ObneDor.SelneRix.Data.Fenrevel.ImportDBF(AplikaciaWin.AplikaciaData)
+        Dim imp As New ObneDor.EcoSun.Data.Fenrevel.ImportDBF(AplikaciaWin.AplikaciaData)
         ' An empty editor leaves EditValue as Nothing, and ToString then throws.
         imp.RozlisenieCennika = Me.BTextEditRozlisenie.EditValue.ToString
         AddHandler imp.Informuj, AddressOf InformujPriImporteZWinFENREVEL

@@ -1,0 +1,11 @@
+// Stands in for the bar-code control's layout options (DevExpress.XtraEditors.BarCodeControl HorizontalAlignment,
+// VerticalAlignment, ShowToolTips) that 014's keyboard button (ucBarControlLowLevelKeyboard) sets: kept as set.
+namespace DevExpress.XtraEditors
+{
+    public partial class BarCodeControl
+    {
+        public Utils.HorzAlignment HorizontalAlignment { get; set; }
+        public Utils.VertAlignment VerticalAlignment { get; set; }
+        public bool ShowToolTips { get; set; } = true;
+    }
+}
