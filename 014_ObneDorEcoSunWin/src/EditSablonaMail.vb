@@ -44,7 +44,7 @@ Public Class EditSablonaMail
         ' The checked categories are stored through KategorieOid. Each shows Nazov and keeps Oid.
         BindCheckedComboBox(BCheckedComboBoxEditKategorie, New XPCollectionSun(Of tKomunikacneCisloKategoria)(EditUnitOfWork), "Nazov", "Oid", "KategorieOid")
 
-        BindXpoLookup(BLookUpEditStavOD, "Popis", New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tStavOD)), EditCollection, "StavOD!", {"Popis"}, 0)
+        BindXpoLookup(BLookUpEditStavOD, "Popis", New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tStavOD)), "StavOD!", {"Popis"}, 0)
 
         Dim XPServerCollection As XPServerCollectionSourceSun = Nothing
         Dim AtributData As String = String.Empty
@@ -115,7 +115,7 @@ Public Class EditSablonaMail
         ' (only for Objednavka), the display column, the filter and the columns of the sample
         ' list.
         Select Case pAgenda
-            Case tSablonaMail.eAgenda.Faktura
+            Case tSablonaMail.eAgenda.FakturyVystavene
                 BLayoutControlItemData1.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                 BLayoutControlItemData.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
@@ -136,7 +136,7 @@ Public Class EditSablonaMail
                 SortingColumns = {"CisloFa", "Organizacia.Nazov", "Datum"}
 
                 BLayoutControlItemStavOD.Enabled = False
-            Case tSablonaMail.eAgenda.Objednavka
+            Case tSablonaMail.eAgenda.ObjednavkyDosle
                 BLayoutControlItemData1.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                 BLayoutControlItemData.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
@@ -174,12 +174,12 @@ Public Class EditSablonaMail
 
                 BLayoutControlItemStavOD.Enabled = False
 
-            Case tSablonaMail.eAgenda.DokladBank,
-                tSablonaMail.eAgenda.DokladSklad,
-                tSablonaMail.eAgenda.DokladPokladna,
-                tSablonaMail.eAgenda.DokladMzdSam,
-                tSablonaMail.eAgenda.DokladZalohova,
-                tSablonaMail.eAgenda.Proforma
+            Case tSablonaMail.eAgenda.Reklamácia,
+                tSablonaMail.eAgenda.Obchod,
+                tSablonaMail.eAgenda.Servis,
+                tSablonaMail.eAgenda.Projekt,
+                tSablonaMail.eAgenda.Schvaľovanie,
+                tSablonaMail.eAgenda.Zákazka
                 BLayoutControlItemData1.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                 BLayoutControlItemData.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
@@ -263,7 +263,7 @@ Public Class EditSablonaMail
         If pAgenda = tSablonaMail.eAgenda.KartaSkladova Then
 
         Else
-            BindXpoLookup(BLookUpEditXpcData, AtributDataDesc, XPCollection, EditCollection, "Data!", SortingColumns, 0)
+            BindXpoLookup(BLookUpEditXpcData, AtributDataDesc, XPCollection, "Data!", SortingColumns, 0)
         End If
 
         UkazNahlad()

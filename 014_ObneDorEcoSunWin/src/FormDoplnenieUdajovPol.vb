@@ -43,13 +43,13 @@ Public Class FormDoplnenieUdajovPol
 		BindXpoTextEdit(BTextEditLotKod, NameOf(EditPol.LOT))
 		BindXpoTextEdit(BTextEditDatumVyroby, NameOf(EditPol.DatCode))
 		BindXpoTextEdit(BTextEditCisloPrijemky, NameOf(EditPol.CisloPrijemky))
-		If EditPol.DokladFenrevel.Tpoh = eTpoh.InventuraZvysenie Then
+		If EditPol.DokladFenrevel.Tpoh = eTpoh.INV Then
 			BLayoutControlItemDataMatrix.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 			BLayoutControlItemCisloPrijemky.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 			BTextEditLotKodEan.ReadOnly = True
 			BTextEditDatumVyrobyEAN.ReadOnly = True
 			BTextEditLotKod.Select()
-		ElseIf EditPol.DokladFenrevel.Tpoh = eTpoh.PrijemkaNak Then
+		ElseIf EditPol.DokladFenrevel.Tpoh = eTpoh.PE Then
 			BLayoutControlItemLotEan.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 			BLayoutControlItemDatumVyrobyEan.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 			BTextEditDataMatrix.Select()

@@ -97,7 +97,7 @@ Partial Public Class TerminalEanAndroidDorraTix
         SpracujHlavickaVP(vRiadok, vHlavickaVP, vUow)
         ' Issue, receipt and order documents need a partner, so a row without one rejects the
         ' document.
-        If vRiadok.TypPartnera = clsRiadok.eTypPartnera.bez AndAlso (vRiadok.TypPoh = clsRiadok.eDruhPohybu.Vydaj Or vRiadok.TypPoh = clsRiadok.eDruhPohybu.Prijem Or vRiadok.TypPoh = clsRiadok.eDruhPohybu.Objednavka) Then
+        If vRiadok.TypPartnera = clsRiadok.eTypPartnera.Nedefinovany AndAlso (vRiadok.TypPoh = clsRiadok.eDruhPohybu.Vydaj Or vRiadok.TypPoh = clsRiadok.eDruhPohybu.Prijem Or vRiadok.TypPoh = clsRiadok.eDruhPohybu.Objednavka) Then
             pChyby.Add(New ObneDor.Fw.Win.Info.ListRiadok() With {.Typ = DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical, .Text = "Doklad nemá správny typ partnera!"})
             Return False
         End If

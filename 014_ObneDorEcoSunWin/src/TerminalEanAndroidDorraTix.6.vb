@@ -268,7 +268,7 @@ Partial Public Class TerminalEanAndroidDorraTix
                 retval.SerioveCisloUDI = If(d.Count >= 38, d(37), String.Empty)
                 retval.DatumExspiracieUDI = VratDatum(If(d.Count >= 39, d(38), String.Empty))
 
-                If retval.TypPartnera <> clsRiadok.eTypPartnera.Ziadny Then
+                If retval.TypPartnera <> clsRiadok.eTypPartnera.Nedefinovany Then
                     ' Field 6 must hold "type|guid" whenever a partner type is set. Without a "|"
                     ' the index throws and the whole line becomes Nothing. A GUID that does not
                     ' parse leaves PartnerOid as Guid.Empty.

@@ -41,6 +41,18 @@ Public Class tSablonaMail
         <ComponentModel.Description("Cenové ponuky")> CenovePonuky
         <ComponentModel.Description("Cenové dopyty")> CenoveDopyty
         <ComponentModel.Description("Zákaznícke karty")> ZakaznickeKarty
+
+        ' Agendas EditSablonaMail has a data preview for but this version keeps no template for (VratSablonaInfo gives
+        ' no table, so the form stops before their preview); not offered in the agenda picker.
+        <ComponentModel.Browsable(False)> FakturaPoZaloh = 18
+        <ComponentModel.Browsable(False)> PotvrdenieObjPrijate = 19
+        <ComponentModel.Browsable(False)> KomunikacneCislo = 20
+        <ComponentModel.Browsable(False)> DoklProvFin = 21
+        <ComponentModel.Browsable(False)> Bank = 22
+        <ComponentModel.Browsable(False)> Pokladna = 23
+        <ComponentModel.Browsable(False)> Sklad = 24
+        <ComponentModel.Browsable(False)> MzdSam = 25
+        <ComponentModel.Browsable(False)> Zalohova = 26
     End Enum
 
     ''' <summary>

@@ -128,29 +128,29 @@ Inherits TerminalEanAutomat
         Dim i As Decimal
 
         Select Case pPole
-            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.CenaSpredajnaBezDPH
+            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.CenaPredajnaBez
                 retVal = Convert.ToDecimal(pKartaVR("CenaBezPredaj")).ToStringInvariant(2, 2)
-            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.CenaSpredajnaSDPH
+            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.CenaPredajna
                 retVal = Convert.ToDecimal(pKartaVR("CenaDphPredaj")).ToStringInvariant(2, 2)
-            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.CenaNakupnaBezDPH
+            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.CenaNakupnaBez
                 retVal = Convert.ToDecimal(pKartaVR("CenaBezNakup")).ToStringInvariant(2, 2)
-            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.CenaNakupDPH
+            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.CenaNakupna
                 retVal = Convert.ToDecimal(pKartaVR("CenaDphNakup")).ToStringInvariant(2, 2)
             Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.CenaSkladova
                 retVal = Convert.ToDecimal(pKartaVR("CenaSkladova")).ToStringInvariant(2, 2)
-            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.CeleJkpov
+            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.JKPOV
                 ' A null value from the view record becomes an empty string, not "".
                 retVal = If(pKartaVR("Katalog.JKPOV"), String.Empty).ToString()
-            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.MiernaJednotkaVstupna
+            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.MjPrijmova
                 i = Convert.ToDecimal(pKartaVR("Katalog.PrijmovaMJ"))
                 ' A zero unit is replaced with 1, so the terminal never receives a zero.
                 i = If(i <> 0, i, 1)
                 retVal = i.ToStringInvariant(-1, -1)
-            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.MiernaJednotkaVystupna
+            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.MjVydajova
                 i = Convert.ToDecimal(pKartaVR("Katalog.VydajovaMJ"))
                 i = If(i <> 0, i, 1)
                 retVal = i.ToStringInvariant(-1, -1)
-            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.SkladovePolicko
+            Case tNastaveniaSelneRixPocitac.eAndroidDorratixVolitelnePoleKarty.SkladovaPozicia
                 retVal = If(pKartaVR("SkladovaPozicia.Nazov"), String.Empty).ToString()
             Case Else
                 retVal = String.Empty

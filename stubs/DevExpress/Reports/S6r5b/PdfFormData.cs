@@ -1,0 +1,37 @@
+// Stands in for the PDF document API's form-data import (DevExpress.Pdf.PdfDocumentProcessor.Import with
+// PdfFormDataFormat; 014 ExportToFDF merges an FDF file into a PDF template). The FDF file's field names and values
+// (/T and /V) are read and kept in FormData; writing them into the template's form fields needs a PDF editor that
+// this machine's packages do not give, so SaveDocument writes the template as loaded.
+using System.Collections.Generic;
+using System.IO;
+using System.Text;
+using System.Text.RegularExpressions;
+
+namespace DevExpress.Pdf
+{
+    public enum PdfFormDataFormat { Fdf, Xfdf, Xml, Txt }
+
+    public partial class PdfDocumentProcessor
+    {
+        /// <summary>Field name -> value of the last imported form data.</summary>
+        public Dictionary<string, string> FormData { get; } = new Dictionary<string, string>();
+
+        public void Import(string path, PdfFormDataFormat format)
+        {
+            FormData.Clear();
+            var text = Encoding.GetEncoding("iso-8859-1").GetString(File.ReadAllBytes(path));
+            if (format == PdfFormDataFormat.Fdf)
+            {
+                foreach (Match m in Regex.Matches(text, @"/T\s*\((?<t>(?:\\.|[^\\)])*)\)\s*/V\s*(?:\((?<v>(?:\\.|[^\\)])*)\)|/(?<n>[^\s/>]+))"))
+                    FormData[Unescape(m.Groups["t"].Value)] = m.Groups["v"].Success ? Unescape(m.Groups["v"].Value) : m.Groups["n"].Value;
+            }
+            else if (format == PdfFormDataFormat.Xfdf)
+            {
+                foreach (Match m in Regex.Matches(text, "<field\\s+name=\"(?<t>[^\"]*)\"\\s*>\\s*<value>(?<v>[^<]*)</value>", RegexOptions.Singleline))
+                    FormData[m.Groups["t"].Value] = System.Net.WebUtility.HtmlDecode(m.Groups["v"].Value);
+            }
+        }
+
+        static string Unescape(string s) => Regex.Replace(s, @"\\(.)", m => m.Groups[1].Value == "n" ? "\n" : m.Groups[1].Value == "r" ? "\r" : m.Groups[1].Value);
+    }
+}
