@@ -114,23 +114,23 @@ Partial Public Class TerminalEanAndroidDorraTix
         Else
             'ak existuje voliteľné pole
             Select Case pDokladTypVolitelnePole.DokladTyp.TypPohybu.Tpoh
-                Case tPohybySkratky.VxD
+                Case eTpoh.VE
                     JeFaktura = True
                     TypDoklad = eTypDoklad.Vydaj
-                Case tPohybySkratky.PxC
+                Case eTpoh.PE
                     JeFaktura = True
                     TypDoklad = eTypDoklad.Prijem
-                Case tPohybySkratky.OD
+                Case eTpoh.OD_PFV
                     JeFaktura = True
                     TypDoklad = eTypDoklad.ObjednavkaDosla
-                Case tPohybySkratky.OV
+                Case eTpoh.OV_PFD
                     JeFaktura = True
                     TypDoklad = eTypDoklad.ObjednavkaVystavena
-                Case tPohybySkratky.VI
+                Case eTpoh.VI
                     TypDoklad = eTypDoklad.InternyVydaj
-                Case tPohybySkratky.PI
+                Case eTpoh.PI
                     TypDoklad = eTypDoklad.InternyPrijem
-                Case tPohybySkratky.INV
+                Case eTpoh.INV
                     TypDoklad = eTypDoklad.Inventura
                 Case Else
                     TypDoklad = eTypDoklad.Nedefinovany
@@ -403,7 +403,7 @@ Partial Public Class TerminalEanAndroidDorraTix
                 Return False
             End If
 
-            Dim Karta As tKarta = CType(ImpDoklad, tDokladFenrevelShop).Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"({NameOf(tKarta.Sklad)} = ?) And ({NameOf(tKarta.Katalog)}.{NameOf(tKatalogZoznam.Cislo)} = ?)", Sklad.Oid, Riadok.Cislo))
+            Dim Karta As tKarta = CType(ImpDoklad, tDokladFenrevelShop).Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"({NameOf(tKarta.Sklad)} = ?) And ({NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Cislo)} = ?)", Sklad.Oid, Riadok.Cislo))
             ' A missing card is reported and the loop goes on, so every missing card gets listed.
             ' The result then becomes False through the final critical-entry count.
             If Karta Is Nothing Then
@@ -411,7 +411,7 @@ Partial Public Class TerminalEanAndroidDorraTix
                            .Typ = DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical,
                            .Text = $"Nenájdená skladová karta, sklad: ""{Riadok.Sklad}"", číslo: ""{Riadok.Cislo}""!"})
             Else
-                MJPV = Karta.Katalog.VsetkyMJ.Where(Function(x) x.MatchMJ(Riadok.MerM, Riadok.MerJ)).Select(Function(x) x).FirstOrDefault
+                MJPV = Karta.Katalog.VsetkyMJ.Where(Function(x) x.MJ IsNot Nothing AndAlso x.MJ.Kod = Riadok.MJ).Select(Function(x) x).FirstOrDefault
 
                 Mnoz = Riadok.Mnozstvo
                 ' With both accumulation settings on, the quantity is converted by the matched
@@ -441,7 +441,7 @@ Partial Public Class TerminalEanAndroidDorraTix
 
                     If JeAkumulacievPohlade Then
 
-                        ImpPol = CType(ImpDoklad, tDokladFenrevelShop).PolozkyBase.OfType(Of tPol)().Where(Function(pol) pol.Cislo = Karta.Katalog.Cislo).Select(
+                        ImpPol = ImpDoklad.PolozkyBase.OfType(Of tPol)().Where(Function(pol) pol.Cislo = Karta.Katalog.Cislo).Select(
                          Function(pol) pol).FirstOrDefault
                     End If
 
@@ -452,14 +452,14 @@ Partial Public Class TerminalEanAndroidDorraTix
                     ' The match needs the same number, the same batch (or both empty) and the same
                     ' expiry (or both Nothing), so different batches or expiries stay on separate
                     ' items.
-                    ImpPol = CType(ImpDoklad, tDokladFenrevelShop).PolozkyBase.OfType(Of tPol)().Where(Function(pol) CBool(IIf(pol.Cislo = Karta.Katalog.Cislo AndAlso (pol.SarzaCislo = Riadok.SarzaCislo OrElse (String.IsNullOrEmpty(pol.SarzaCislo) AndAlso String.IsNullOrEmpty(Riadok.SarzaCislo))) AndAlso (pol.DatumExp = Riadok.PolDatumExp OrElse (pol.DatumExp Is Nothing AndAlso Riadok.PolDatumExp Is Nothing)), True, False))).Select(Function(pol) pol).FirstOrDefault
+                    ImpPol = ImpDoklad.PolozkyBase.OfType(Of tPol)().Where(Function(pol) CBool(IIf(pol.Cislo = Karta.Katalog.Cislo AndAlso (pol.SarzaCislo = Riadok.SarzaCislo OrElse (String.IsNullOrEmpty(pol.SarzaCislo) AndAlso String.IsNullOrEmpty(Riadok.SarzaCislo))) AndAlso (pol.DatumExp = Riadok.PolDatumExp OrElse (pol.DatumExp Is Nothing AndAlso Riadok.PolDatumExp Is Nothing)), True, False))).Select(Function(pol) pol).FirstOrDefault
 
                 End If
 
                 If JeZdrojovyTypPrijemVydaj AndAlso ImpPol Is Nothing Then
                     ' For an existing document the match is by number and the same card instance.
                     ' If none matches, a new item is created and added to that document.
-                    ImpPol = CType(ImpDoklad, tDokladFenrevelShop).PolozkyBase.OfType(Of tPol)().Where(Function(pol) CBool(IIf(pol.Cislo = Karta.Katalog.Cislo AndAlso pol.SkladKarta Is Karta, True, False))).Select(Function(pol) pol).FirstOrDefault
+                    ImpPol = ImpDoklad.PolozkyBase.OfType(Of tPol)().Where(Function(pol) CBool(IIf(pol.Cislo = Karta.Katalog.Cislo AndAlso pol.SkladKarta Is Karta, True, False))).Select(Function(pol) pol).FirstOrDefault
                 End If
 
                 If ImpPol Is Nothing Then
@@ -554,7 +554,7 @@ Partial Public Class TerminalEanAndroidDorraTix
 
                                 ' Only packaging items generated in this import (new records)
                                 ' inherit the item's scan names.
-                                Dim ImpPolOblec As IEnumerable(Of tPol) = CType(ImpDoklad, tDokladFenrevelShop).PolozkyBase.OfType(Of tPol)().Where(Function(x) x.GenerovanyObal AndAlso x.NovyZaznam)
+                                Dim ImpPolOblec As IEnumerable(Of tPol) = ImpDoklad.PolozkyBase.OfType(Of tPol)().Where(Function(x) x.GenerovanyObal AndAlso x.NovyZaznam)
                                 For Each ImpPloOblec As tPol In ImpPolOblec
                                     ImpPloOblec.NazovScan = ImpPol.NazovScan
                                     ImpPloOblec.NazovScan2 = ImpPol.NazovScan2

@@ -34,14 +34,15 @@ Partial Public Class TerminalEanAndroidDorraTix
         ' After the document is linked, the bridge call is made with the production order's Oid.
         Dim vInit As New MostikParams
         vInit.VolaciObjekt = vResult.Oid
-        Dim vVysledok As Boolean = MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(Of Boolean)(AWE, eMostikTypVolba.DokNedokVyroba, vInit)
+        MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(AWE, eMostikTypVolba.DokNedokVyroba, vInit)
+        Dim vVysledok As Boolean = vInit.Odpoved
     End Sub
 
     Private Sub SpracujZdrojovyDokladObjednavka(pDoklad As tDokladFS, pZdroj As tDokladOPF, pDokladTyp As tDokladTyp)
         Dim pPoloziek As New ArrayList
         ' Every item of the order is passed by Oid, so the whole order is applied to the document.
         pPoloziek.AddRange(pZdroj.Polozky.OfType(Of tPolOPF).Select(Function(pol) pol.Oid).ToArray)
-        pDoklad.PriradObjednavku(pZdroj, pPoloziek, False, False, eSposobNapojeniaObj.Nula, eSposobOceneniaPoloziekObj.NulovaCena, eSposobUplateniaZliav.Nula, pDokladTyp, False, Nothing, ADE.SpolocneAppDataEcoSun.Drararo, False)
+        pDoklad.PriradObjednavku(pZdroj, pPoloziek, False, False, eSposobNapojeniaObj.Pripojit, eSposobOceneniaPoloziekObj.PodlaFA, eSposobUplateniaZliav.PodlaFA, pDokladTyp, False, Nothing, ADE.SpolocneAppDataEcoSun.Drararo, False)
     End Sub
 
     Private Sub SpracujZdrojovyDokladVyrobnyPrikaz(pDoklad As tDokladFS, pVyrobnyPrikaz As tVyrobnyPrikaz)
@@ -65,7 +66,7 @@ Partial Public Class TerminalEanAndroidDorraTix
         If pRiadok.VolitelnePoleHlavicka1.IsNotEmpty Then
             Dim vAlgoritmusVPH As tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleHlavicka = Me.VratAlgoritmusVPH(pRiadok.TypPoh, 1)
             Select Case vAlgoritmusVPH
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleHlavicka.Kod
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleHlavicka.TypDokladu
                     pDorraTixTypDokladu = Me.SpracujHlavickaVPVratDorraTixTypDokladu(pRiadok.VolitelnePoleHlavicka1, pUow)
 
                 Case Else
@@ -75,7 +76,7 @@ Partial Public Class TerminalEanAndroidDorraTix
         If pRiadok.VolitelnePoleHlavicka2.IsNotEmpty Then
             Dim vAlgoritmusVPH As tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleHlavicka = Me.VratAlgoritmusVPH(pRiadok.TypPoh, 2)
             Select Case vAlgoritmusVPH
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleHlavicka.Kod
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleHlavicka.TypDokladu
                     pDorraTixTypDokladu = Me.SpracujHlavickaVPVratDorraTixTypDokladu(pRiadok.VolitelnePoleHlavicka2, pUow)
 
                 Case Else
@@ -137,7 +138,7 @@ Partial Public Class TerminalEanAndroidDorraTix
         If pRiadok.VolitelnePolePolozka1.IsNotEmpty Then
             Dim vAlgoritmusVPP As tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka = Me.VratAlgoritmusVPP(pRiadok.TypPoh, 1)
             Select Case vAlgoritmusVPP
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.Cena_s_DPH
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.CenaDPH
                     pPolozka.CenaDph = pRiadok.VolitelnePolePolozka1.ToDecimal
                 Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.CenaBezDPH
                     pPolozka.CenaBezDph = pRiadok.VolitelnePolePolozka1.ToDecimal
@@ -145,18 +146,18 @@ Partial Public Class TerminalEanAndroidDorraTix
                     Me.SpracujPolozkaVPSarza(pPolozka, pRiadok.VolitelnePolePolozka1, pMnozstvo)
                 Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.NovyEan
                     Me.SpracujPolozkaVPVzdyNovyEAN(pPolozka, pRiadok.VolitelnePolePolozka1)
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.NovyZmenaEan
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.EAN
                     Me.SpracujPolozkaVPNovyZmenaEAN(pPolozka, pRiadok.VolitelnePolePolozka1)
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.NovaZmenaSkladovaPozicia
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.SkladovaPozicia
                     Me.SpracujPolozkaVPNovaZmenaSkladovaPozicia(pPolozka, pRiadok.VolitelnePolePolozka1, pMnozstvo, pZdrojovyDokladJeSkladovyDoklad)
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.NoveZmenaJKPOV
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.JKPOV
                     Me.SpracujPolozkaVPNoveZmenaJKPOV(pPolozka, pRiadok.VolitelnePolePolozka1)
             End Select
         End If
         If pRiadok.VolitelnePolePolozka2.IsNotEmpty Then
             Dim vAlgoritmusVPP As tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka = Me.VratAlgoritmusVPP(pRiadok.TypPoh, 2)
             Select Case vAlgoritmusVPP
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.Cena_s_DPH
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.CenaDPH
                     pPolozka.CenaDph = pRiadok.VolitelnePolePolozka2.ToDecimal
                 Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.CenaBezDPH
                     pPolozka.CenaBezDph = pRiadok.VolitelnePolePolozka2.ToDecimal
@@ -164,18 +165,18 @@ Partial Public Class TerminalEanAndroidDorraTix
                     Me.SpracujPolozkaVPSarza(pPolozka, pRiadok.VolitelnePolePolozka2, pMnozstvo)
                 Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.NovyEan
                     Me.SpracujPolozkaVPVzdyNovyEAN(pPolozka, pRiadok.VolitelnePolePolozka2)
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.NovyZmenaEan
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.EAN
                     Me.SpracujPolozkaVPNovyZmenaEAN(pPolozka, pRiadok.VolitelnePolePolozka2)
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.NovaZmenaSkladovaPozicia
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.SkladovaPozicia
                     Me.SpracujPolozkaVPNovaZmenaSkladovaPozicia(pPolozka, pRiadok.VolitelnePolePolozka2, pMnozstvo, pZdrojovyDokladJeSkladovyDoklad)
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.NoveZmenaJKPOV
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.JKPOV
                     Me.SpracujPolozkaVPNoveZmenaJKPOV(pPolozka, pRiadok.VolitelnePolePolozka2)
             End Select
         End If
         If pRiadok.VolitelnePolePolozka3.IsNotEmpty Then
             Dim vAlgoritmusVPP As tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka = Me.VratAlgoritmusVPP(pRiadok.TypPoh, 3)
             Select Case vAlgoritmusVPP
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.Cena_s_DPH
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.CenaDPH
                     pPolozka.CenaDph = pRiadok.VolitelnePolePolozka3.ToDecimal
                 Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.CenaBezDPH
                     pPolozka.CenaBezDph = pRiadok.VolitelnePolePolozka3.ToDecimal
@@ -183,11 +184,11 @@ Partial Public Class TerminalEanAndroidDorraTix
                     Me.SpracujPolozkaVPSarza(pPolozka, pRiadok.VolitelnePolePolozka3, pMnozstvo)
                 Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.NovyEan
                     Me.SpracujPolozkaVPVzdyNovyEAN(pPolozka, pRiadok.VolitelnePolePolozka3)
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.NovyZmenaEan
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.EAN
                     Me.SpracujPolozkaVPNovyZmenaEAN(pPolozka, pRiadok.VolitelnePolePolozka3)
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.NovaZmenaSkladovaPozicia
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.SkladovaPozicia
                     Me.SpracujPolozkaVPNovaZmenaSkladovaPozicia(pPolozka, pRiadok.VolitelnePolePolozka3, pMnozstvo, pZdrojovyDokladJeSkladovyDoklad)
-                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.NoveZmenaJKPOV
+                Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePolePolozka.JKPOV
                     Me.SpracujPolozkaVPNoveZmenaJKPOV(pPolozka, pRiadok.VolitelnePolePolozka3)
             End Select
         End If

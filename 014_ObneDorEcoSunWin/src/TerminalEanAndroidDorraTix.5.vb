@@ -62,7 +62,7 @@ Partial Public Class TerminalEanAndroidDorraTix
     Private Function SpracujPolozkaVPNovaZmenaSkladovaPoziciaMultiPozicia(ByVal pUow As UnitOfWorkEcoSun,
                                                                           ByVal pSkladovaPozicia As String) As tSkladovaPozicia
         Dim polozkaSklPoz As tSkladovaPozicia
-        polozkaSklPoz = pUow.FindObject(Of tSkladovaPozicia)(CriteriaOperator.Parse($"{tSkladovaPozicia.PropName.Nazov} = ?", pSkladovaPozicia))
+        polozkaSklPoz = pUow.FindObject(Of tSkladovaPozicia)(CriteriaOperator.Parse($"{NameOf(tSkladovaPozicia.Nazov)} = ?", pSkladovaPozicia))
         If polozkaSklPoz Is Nothing Then
             ' A separate unit of work commits only the new position, so pending changes in
             ' pUow are not committed with it.
@@ -73,7 +73,7 @@ Partial Public Class TerminalEanAndroidDorraTix
             End Using
             ' Loaded again through pUow because the object created above belongs to the
             ' disposed unit of work.
-            polozkaSklPoz = pUow.FindObject(Of tSkladovaPozicia)(CriteriaOperator.Parse($"{tSkladovaPozicia.PropName.Nazov} = ?", pSkladovaPozicia))
+            polozkaSklPoz = pUow.FindObject(Of tSkladovaPozicia)(CriteriaOperator.Parse($"{NameOf(tSkladovaPozicia.Nazov)} = ?", pSkladovaPozicia))
         End If
         Return polozkaSklPoz
     End Function
@@ -177,7 +177,7 @@ Partial Public Class TerminalEanAndroidDorraTix
         If pOidPohybu.IsNotEmpty = True Then
             dtyp = pUow.FindObjectByOid(Of tDokladTyp)(pOidPohybu.Value, False)
         Else
-            dtyp = pUow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse($"{tDokladTyp.PropName.Kod} = ?", pDefaultKodPohybu))
+            dtyp = pUow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse($"{NameOf(tDokladTyp.Kod)} = ?", pDefaultKodPohybu))
         End If
         Return dtyp
     End Function
@@ -191,7 +191,7 @@ Partial Public Class TerminalEanAndroidDorraTix
                                                ByVal pUow As UnitOfWorkEcoSun,
                                                ByVal pDokladTypVolitelnePole As tDorraTixTypDokladu) As Boolean
         Dim polIdx As Integer = 0
-        Dim vyrob As tVyrobaShop = Nothing
+        Dim vyrob As Object = Nothing
         Dim paragon As tParagon = Nothing
         Dim paragonPol As tParagonPol = Nothing
         Dim sklad As tSklad
@@ -221,8 +221,8 @@ Partial Public Class TerminalEanAndroidDorraTix
 
         ' The first row's warehouse must exist, because its Neviazany flag is read below
         ' without a check.
-        sklad = pUow.FindObject(Of tSklad)(CriteriaOperator.Parse($"{tSklad.PropName.Cislo} = ?", riadok.Sklad))
-        zk = pUow.FindObject(Of tZakaznickaKarta)(CriteriaOperator.Parse($"{tZakaznickaKarta.PropName.Oid} = ?", riadok.PartnerOid))
+        sklad = pUow.FindObject(Of tSklad)(CriteriaOperator.Parse($"{NameOf(tSklad.Cislo)} = ?", riadok.Sklad))
+        zk = pUow.FindObject(Of tZakaznickaKarta)(CriteriaOperator.Parse($"{NameOf(tZakaznickaKarta.Oid)} = ?", riadok.PartnerOid))
 
         If jePrefixovat Then
             If zk IsNot Nothing Then
@@ -238,8 +238,8 @@ Partial Public Class TerminalEanAndroidDorraTix
         paragon.Oid = Guid.NewGuid
         paragon.ZakaznickaKarta = zk
         paragon.Identifikator = prefix
-        paragon.TypHlavicky = tParagon.eTypHlavicky.ZakladnyBlocek
-        paragon.Povod = tParagon.ePovod.Pokladna
+        paragon.TypHlavicky = tParagon.eTypHlavicky.Normalna
+        paragon.Povod = tParagon.ePovod.Shop
         paragon.Datum = Now
         paragon.DKP = String.Empty
         paragon.Stav = String.Empty
@@ -250,7 +250,7 @@ Partial Public Class TerminalEanAndroidDorraTix
         paragon.ZlavaPolozkou = ADE.Nastavenia.GlobalShop.ZlavaIndividualnaPolozkou
 
         ' Items are kept in Poradie order.
-        paragon.Polozky.Sorting = New DevExpress.Xpo.SortingCollection(New DevExpress.Xpo.SortProperty(tParagonPol.PropName.Poradie, DevExpress.Xpo.DB.SortingDirection.Ascending))
+        paragon.Polozky.Sorting = New DevExpress.Xpo.SortingCollection(New DevExpress.Xpo.SortProperty(NameOf(tParagonPol.Poradie), DevExpress.Xpo.DB.SortingDirection.Ascending))
         ' Priradim cennu triedu
         paragon.CenyNaKarte = New CenyNaKarte(True)
         paragon.CenyNaKarte.SkladNeviazany = sklad.Neviazany
@@ -265,12 +265,12 @@ Partial Public Class TerminalEanAndroidDorraTix
 
             ' A missing warehouse or card only logs a critical entry and skips that row. The
             ' receipt is still built and committed from the remaining rows.
-            sklad = paragon.Uow.FindObject(Of tSklad)(CriteriaOperator.Parse($"{tSklad.PropName.Cislo} = ?", riadokLoop.Sklad))
+            sklad = paragon.Uow.FindObject(Of tSklad)(CriteriaOperator.Parse($"{NameOf(tSklad.Cislo)} = ?", riadokLoop.Sklad))
             If sklad Is Nothing Then
                 pChyby.Add(New ListRiadok With {.Typ = DXErrorProvider.ErrorType.Critical,
                                                 .Text = $"Nenájdený sklad ""{riadokLoop.Sklad}""!"})
             Else
-                Dim skladKarta As tKarta = paragon.Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"({tKarta.PropName.Sklad} = ?) And ({tKarta.PropName.Katalog}.{tKatalog.PropName.Cislo} = ?)",
+                Dim skladKarta As tKarta = paragon.Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"({NameOf(tKarta.Sklad)} = ?) And ({NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Cislo)} = ?)",
                                                                     sklad.Oid,
                                                                     riadokLoop.Cislo))
                 If skladKarta Is Nothing Then
@@ -279,7 +279,7 @@ Partial Public Class TerminalEanAndroidDorraTix
                 Else
                     ' Option Compare Text makes this unit match case-insensitive.
                     mjpv = (From x In skladKarta.Katalog.VsetkyMJ
-                            Where x.MJ = riadokLoop.MJ
+                            Where x.MJ IsNot Nothing AndAlso x.MJ.Kod = riadokLoop.MJ
                             Select x).FirstOrDefault
                     mnozstvo = riadokLoop.Mnozstvo
                     ' When both accumulation settings are on, the quantity is converted to the
@@ -306,7 +306,7 @@ Partial Public Class TerminalEanAndroidDorraTix
                         paragonPol = New tParagonPol(pUow)
                     End If
                     paragonPol.Paragon = paragon
-                    paragonPol.TypPolozky = tParagonPol.eTypPolozky.Vydaj
+                    paragonPol.TypPolozky = tParagonPol.eTypPolozky.Normalna
                     ' Reassigned on every row, so a merged item takes the item count at its
                     ' last row.
                     paragonPol.Poradie = paragon.Polozky.Count

@@ -380,14 +380,14 @@ Partial Public Class TerminalEanAndroidDorraTix
             Dim upl As ObneDor.Fw.Win.uPanelGrid
             Using uow As New UnitOfWorkEcoSun(Me.ADE)
                 '' vytvorenie potrebneho / ja som vytvarala iba ak je objednavka pred uzatvorenim / neuzatvorena, cize kontrola podla typu lebo ak dok vytlacat nejde, doslo by k chybe
-                upl = New ObneDor.Fw.Win.uPanelGrid With {.oAplikaciaWin = Me.AWE, .Uow = uow, .NahradnyTypPreTlacak = NameOf(uPanelGridVe), .defVolbaTlacak = eTlacDefVolba.eTlacDefPdf, .PomObjectType = GetType(tDokladVE)}
+                upl = New ObneDor.Fw.Win.uPanelGrid With {.oAplikaciaWin = Me.AWE, .Uow = uow, .NahradnyTypPreTlacak = "uPanelGridVe", .defVolbaTlacak = eAkeTlace._131_aDodaciListVe, .PomObjectType = GetType(tDokladVE)}
                 ' Only VE documents with DL set are printed. Otherwise this returns False with
                 ' pChyba untouched, so GenerujPodpis fails with an empty error text.
                 dok = uow.GetObjectByKey(Of tDokladVE)(pDokladOid) : If dok Is Nothing OrElse dok.DL = False Then Return False
 
                 '' TU sa meni vystupny nazov, vratane pripony .pdf
                 pCestaPDF = Path.Combine(cestaGeneralPDF, $"DL {dok.Cislo}.pdf")
-                Call SpolFunES.VytlacDokladVE(eTlacTyp.eTlacPdf, eTlacCezKlaves.Ziadny, upl, dok, cestaGeneralPDF, False, False, eTlacDefVolba.eTlacDefNahladDok)
+                Call SpolFunES.VytlacDokladVE(1, eTlacCezKlaves.Ziadny, upl, dok, cestaGeneralPDF, False, False, eAkeTlace._131_aDodaciListVe)
             End Using
 
             ' Success is judged only by a file existing at pCestaPDF. The print routine gets just

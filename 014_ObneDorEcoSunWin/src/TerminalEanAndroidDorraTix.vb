@@ -13,7 +13,6 @@ Partial Public Class TerminalEanAndroidDorraTix
     Inherits TerminalEanAutomat
 
 
-    Private AdresarDoklady As IO.DirectoryInfo
 
 
     Private Sub ExportSklady(ByRef pVysledok As String, ByVal pUow As UnitOfWorkEcoSun)
@@ -259,7 +258,7 @@ Partial Public Class TerminalEanAndroidDorraTix
                     ' every card by catalog Oid. A catalog item stocked in several warehouses
                     ' therefore repeats its extra lines per warehouse, each time with that
                     ' warehouse's stock and number.
-                    vDalsieMJView.Filter = CriteriaOperator.Parse($"{tDalsiaMJ.NameOf_Katalog} = ?", vText)
+                    vDalsieMJView.Filter = CriteriaOperator.Parse($"{NameOf(tMjPV.Katalog)} = ?", vText)
                     If vDalsieMJView.Count > 0 Then
                         For Each vDalsiaMJVR As ViewRecord In vDalsieMJView
                             vSwKarty.WriteLine(ExportKartyRiadok(vKartaVR, vKlucovePole, vDalsiaMJVR))
@@ -269,7 +268,7 @@ Partial Public Class TerminalEanAndroidDorraTix
 
 
                 If vDalsieEANView IsNot Nothing Then
-                    vDalsieEANView.Filter = CriteriaOperator.Parse($"{tDalsieEAN.NameOf_Katalog} = ?", vText)
+                    vDalsieEANView.Filter = CriteriaOperator.Parse($"{NameOf(tEANKarty.Katalog)} = ?", vText)
                     If vDalsieEANView.Count > 0 Then
                         For Each vDalsieEANVR As ViewRecord In vDalsieEANView
                             vSwKarty.WriteLine(ExportKartyRiadok(vKartaVR, vKlucovePole, Nothing, vDalsieEANVR))
@@ -281,7 +280,7 @@ Partial Public Class TerminalEanAndroidDorraTix
                 If vSarzeView IsNot Nothing Then
                     ' Batches are filtered by the stock card Oid, not the catalog Oid, so each
                     ' batch line belongs to one warehouse only.
-                    vSarzeView.Filter = CriteriaOperator.Parse($"{tSarzaKarta.NameOf_Karta} = ?", vText3)
+                    vSarzeView.Filter = CriteriaOperator.Parse($"{NameOf(tKartaStavSarza.Karta)} = ?", vText3)
                     If vSarzeView.Count > 0 Then
                         For Each vSarzaVR As ViewRecord In vSarzeView
                             vSwSarze.WriteLine(ExportSarzeRiadok(vKartaVR, vSarzaVR))

@@ -190,6 +190,9 @@ Partial Public MustInherit Class tDoklad
         <ComponentModel.Description("Vyskladnený DL")> VyskladnenyDL = 40
         <ComponentModel.Description("DL pripravený na balenie")> PripravenyNaZabalenieDL = 50
         <ComponentModel.Description("Zabalený DL")> ZabalenyDL = 60
+        ' First and second download of the document's scan (TerminalEanAndroidDorraTix, Pelvino: the second writes NazovScan2).
+        <ComponentModel.Description("Prvé stiahnutie")> Prvy = 70
+        <ComponentModel.Description("Druhé stiahnutie")> Druhe = 80
     End Enum
 
     Public Enum eAkyCiselnyRad As Integer

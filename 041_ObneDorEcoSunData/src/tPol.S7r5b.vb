@@ -1,8 +1,9 @@
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Data
 
-' Written from its caller (014 FormDoplnenieUdajovPol, the item's supplementary data: LOT code, production date code
-' and the receipt number, typed or read from the data matrix/EAN): the three texts the form binds.
+' Written from its callers: 014 FormDoplnenieUdajovPol (the item's supplementary data: LOT code, production date code
+' and the receipt number, typed or read from the data matrix/EAN) binds the three texts; 014 TerminalEanAndroidDorraTix
+' matches an imported row to an item by its batch number and expiry (read from the item's batch rows).
 Partial Public MustInherit Class tPol
 
     Private _LOT As String
@@ -40,4 +41,29 @@ Partial Public MustInherit Class tPol
             SetPropertyValue(NameOf(CisloPrijemky), _CisloPrijemky, value)
         End Set
     End Property
+
+    ''' <summary>The item's batch number: the Sarza of its first batch row (tPolFS.Sarze); Nothing without one.</summary>
+    <NonPersistent>
+    Public ReadOnly Property SarzaCislo As String
+        Get
+            Dim prvaSarza As tPolFsSarza = DajPrvuSarzu()
+            Return If(prvaSarza Is Nothing, Nothing, prvaSarza.Sarza)
+        End Get
+    End Property
+
+    ''' <summary>The expiry of the item's first batch row; Nothing without a batch row or expiry.</summary>
+    <NonPersistent>
+    Public ReadOnly Property DatumExp As Date?
+        Get
+            Dim prvaSarza As tPolFsSarza = DajPrvuSarzu()
+            If prvaSarza Is Nothing OrElse prvaSarza.Exspiracia = Date.MinValue Then Return Nothing
+            Return prvaSarza.Exspiracia
+        End Get
+    End Property
+
+    Private Function DajPrvuSarzu() As tPolFsSarza
+        Dim polFS As tPolFS = TryCast(Me, tPolFS)
+        If polFS Is Nothing OrElse polFS.Sarze Is Nothing OrElse polFS.Sarze.Count = 0 Then Return Nothing
+        Return TryCast(polFS.Sarze(0), tPolFsSarza)
+    End Function
 End Class
