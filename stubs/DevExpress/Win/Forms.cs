@@ -302,29 +302,37 @@ namespace DevExpress.XtraEditors
         void Sync() { if (base.Items.Count != Items.Count || DataSource == null) { base.Items.Clear(); foreach (var i in Items) base.Items.Add(i); } }
         protected override void OnCreateControl() { base.OnCreateControl(); ((CheckedListBoxItemCollectionHost)Items).Owner = this; Sync(); }
         internal void ItemsChanged() { if (DataSource == null) { base.Items.Clear(); foreach (var i in Items) base.Items.Add(i); } }
-        public CheckState GetItemCheckState(int index) => index >= 0 && index < Items.Count ? Items[index].CheckState : CheckState.Unchecked;
+        // Bound to a DataSource the rows are the list's own items (e.g. DataRowView) and their check states are kept here.
+        bool Viazany => DataSource != null;
+        readonly Dictionary<int, CheckState> viazaneStavy = new Dictionary<int, CheckState>();
+        int PocetPoloziek => Viazany ? base.Items.Count : Items.Count;
+        protected override void OnDataSourceChanged(EventArgs e) { viazaneStavy.Clear(); base.OnDataSourceChanged(e); }
+        public CheckState GetItemCheckState(int index) => index < 0 || index >= PocetPoloziek ? CheckState.Unchecked : Viazany ? (viazaneStavy.TryGetValue(index, out var st) ? st : CheckState.Unchecked) : Items[index].CheckState;
         public bool GetItemChecked(int index) => GetItemCheckState(index) == CheckState.Checked;
         public void SetItemCheckState(int index, CheckState state)
         {
-            if (index < 0 || index >= Items.Count) return;
-            var old = Items[index].CheckState; if (old == state) return;
+            if (index < 0 || index >= PocetPoloziek) return;
+            var old = GetItemCheckState(index); if (old == state) return;
             var c = new ItemCheckingEventArgs(index, state, old); ItemChecking?.Invoke(this, c); if (c.Cancel) return;
-            stavNastavujem = true; Items[index].CheckState = c.NewValue; stavNastavujem = false; Invalidate(); ItemCheck?.Invoke(this, new Controls.ItemCheckEventArgs(index, c.NewValue));
+            if (Viazany) viazaneStavy[index] = c.NewValue;
+            else { stavNastavujem = true; Items[index].CheckState = c.NewValue; stavNastavujem = false; }
+            Invalidate(); ItemCheck?.Invoke(this, new Controls.ItemCheckEventArgs(index, c.NewValue));
         }
         public void SetItemChecked(int index, bool value) => SetItemCheckState(index, value ? CheckState.Checked : CheckState.Unchecked);
-        public void CheckAll() { for (int i = 0; i < Items.Count; i++) SetItemChecked(i, true); }
-        public void UnCheckAll() { for (int i = 0; i < Items.Count; i++) SetItemChecked(i, false); }
+        public void CheckAll() { for (int i = 0; i < PocetPoloziek; i++) SetItemChecked(i, true); }
+        public void UnCheckAll() { for (int i = 0; i < PocetPoloziek; i++) SetItemChecked(i, false); }
         public void UnCheckSelectedItems() { foreach (int i in SelectedIndices) SetItemChecked(i, false); }
         public List<object> CheckedItems2 => Items.GetCheckedValues();
-        public CheckedIndexCollection CheckedIndices { get { var c = new CheckedIndexCollection(); for (int i = 0; i < Items.Count; i++) if (Items[i].CheckState == CheckState.Checked) c.Add(i); return c; } }
-        public List<CheckedListBoxItem> CheckedItems => Items.Cast<CheckedListBoxItem>().Where(i => i.CheckState == CheckState.Checked).ToList();
+        public CheckedIndexCollection CheckedIndices { get { var c = new CheckedIndexCollection(); for (int i = 0; i < PocetPoloziek; i++) if (GetItemCheckState(i) == CheckState.Checked) c.Add(i); return c; } }
+        /// <summary>The checked items: the CheckedListBoxItems, or bound to a DataSource its checked rows.</summary>
+        public List<object> CheckedItems => CheckedIndices.Select(i => Viazany ? base.Items[i] : (object)Items[i]).ToList();
         protected override void OnDrawItem(DrawItemEventArgs e)
         {
-            if (e.Index < 0 || e.Index >= Items.Count) return;
+            if (e.Index < 0 || e.Index >= PocetPoloziek) return;
             e.DrawBackground();
-            CheckBoxRenderer.DrawCheckBox(e.Graphics, new Point(e.Bounds.Left + 1, e.Bounds.Top + 1), Items[e.Index].CheckState == CheckState.Checked ? System.Windows.Forms.VisualStyles.CheckBoxState.CheckedNormal : System.Windows.Forms.VisualStyles.CheckBoxState.UncheckedNormal);
+            CheckBoxRenderer.DrawCheckBox(e.Graphics, new Point(e.Bounds.Left + 1, e.Bounds.Top + 1), GetItemCheckState(e.Index) == CheckState.Checked ? System.Windows.Forms.VisualStyles.CheckBoxState.CheckedNormal : System.Windows.Forms.VisualStyles.CheckBoxState.UncheckedNormal);
             var ap = new AppearanceObject { Font = e.Font }; DrawItem?.Invoke(this, new ListBoxDrawItemEventArgs(new GraphicsCache(e.Graphics), ap, e.Bounds, GetItem(e.Index), e.Index, e.State));
-            TextRenderer.DrawText(e.Graphics, Items[e.Index].ToString(), ap.Font, new Point(e.Bounds.Left + 18, e.Bounds.Top + 1), e.ForeColor);
+            TextRenderer.DrawText(e.Graphics, Viazany ? GetItemText(base.Items[e.Index]) : Items[e.Index].ToString(), ap.Font, new Point(e.Bounds.Left + 18, e.Bounds.Top + 1), e.ForeColor);
         }
         protected override void OnMouseClick(MouseEventArgs e)
         {
