@@ -507,7 +507,7 @@ Public Enum EnumTypPartnera
     ''' </summary>
     <ObneDor.Fw.Data.DescriptionEN("Omited")> Nezaradený = 100
     ' Code "Z" of the AldeRix partner import (AldeRixImportOrganizacii).
-    <ObneDor.Fw.Data.DescriptionEN("Source")> <System.ComponentModel.Description("Zdroj")> Zdroj = 101
+    <ObneDor.Fw.Data.DescriptionEN("Source")> <System.ComponentModel.Description("Zdroj")> Zdroj = 110
 End Enum
 
 Public Enum EnumTypViazaciehoProstriedku

@@ -592,7 +592,7 @@ Public Enum eTypPripadu
     ServisSkoleni = 7
     ' Marketing campaigns (GridKampan lists the cases of this kind).
     <System.ComponentModel.Description("Kampaň")> <ObneDor.Fw.Data.DescriptionEn("Campaign")>
-    Kampan = 8
+    Kampan = 20
 End Enum
 
 
