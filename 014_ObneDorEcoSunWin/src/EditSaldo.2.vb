@@ -69,12 +69,12 @@ Partial Public Class EditSaldo
             End If
         End If
 
-        BindXpoLookupView(BLookUpZodpovedny, "LoginMeno", XpViewPlatniUzivatelia(), "Zodpovedny!", "LoginMeno")
-        BindXpoLookupView(BLookUpEditStav, "Nazov", GetView(Of tStavSaldo)(, ), "Stav!", "Nazov")
+        BindXpoLookupView(BLookUpZodpovedny, "LoginMeno", XpViewPlatniUzivatelia(), "Zodpovedny!", {"LoginMeno"})
+        BindXpoLookupView(BLookUpEditStav, "Nazov", GetView(Of tStavSaldo)(, ), "Stav!", {"Nazov"})
 
         BindXpoRtfPanel(RtFpanelPoznamka, "Poznamka")
 
-        BindXpoLookupView(BLookUpEditXpcBankUcet, "IBANformat", _BankUctyOrg, "BankovyUcet!", "IBANformat", "CisloUctu", "BankUstav.Kod", "Popis", "BankUstav.Nazov")
+        BindXpoLookupView(BLookUpEditXpcBankUcet, "IBANformat", _BankUctyOrg, "BankovyUcet!", {"IBANformat", "CisloUctu", "BankUstav.Kod", "Popis", "BankUstav.Nazov"})
         ' ParentObject stays Nothing when the balance has no organization.
         BLookUpEditXpcBankUcet.ParentObject = lorganizacia
 

@@ -619,7 +619,7 @@ Partial Class EditSaldo
         Me.UPanelGridPolozky.filteringUIContext = Nothing
         Me.UPanelGridPolozky.FormatColumnsDict = Nothing
         Me.UPanelGridPolozky.GridID = Nothing
-        Me.UPanelGridPolozky.GridStatusBar = Fw.Win.GridStatusBar.Default
+        Me.UPanelGridPolozky.GridStatusBar = Fw.Win.Moznosti.Predvolene
         Me.UPanelGridPolozky.IsLinqDatasource = False
         Me.UPanelGridPolozky.jePrezeraciMod = False
         Me.UPanelGridPolozky.KontrolovatChybneSumare = False
@@ -671,7 +671,7 @@ Partial Class EditSaldo
         Me.UPanelGridSplKalendar.filteringUIContext = Nothing
         Me.UPanelGridSplKalendar.FormatColumnsDict = Nothing
         Me.UPanelGridSplKalendar.GridID = Nothing
-        Me.UPanelGridSplKalendar.GridStatusBar = Fw.Win.GridStatusBar.Default
+        Me.UPanelGridSplKalendar.GridStatusBar = Fw.Win.Moznosti.Predvolene
         Me.UPanelGridSplKalendar.IsLinqDatasource = False
         Me.UPanelGridSplKalendar.jePrezeraciMod = False
         Me.UPanelGridSplKalendar.KontrolovatChybneSumare = False

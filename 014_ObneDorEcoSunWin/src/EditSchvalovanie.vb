@@ -134,7 +134,7 @@ Public Class EditSchvalovanie
 
             ' These three request and forward states create a sub-task linked to ParentObject.
             ' Every other non-final state creates a standalone task.
-            If StavSchvalovania = EnumStavSchvalovania.PoziadavkaNaSchvalenie_ZmenaVlaStaveky Or StavSchvalovania = EnumStavSchvalovania.PosunutaPoziadavkaNaSchvalenie_FinalneSchvalovanie Or StavSchvalovania = EnumStavSchvalovania.PresunutaPoziadavkaNaSchvalenie_FinalneSchvalovanie Then
+            If StavSchvalovania = EnumStavSchvalovania.Vyžiadané_schválenie Or StavSchvalovania = EnumStavSchvalovania.Schválené_a_posunuté Or StavSchvalovania = EnumStavSchvalovania.Presunuté Then
                 If Not Me.jeVytvorenaSchvalovaciaUloha Then
                     If Not hromadneSchvalovanie Then
                         VytvorSchvalovaciuUlohu(True)
@@ -183,7 +183,7 @@ Public Class EditSchvalovanie
         Dim telo As String
         ' Document-approval cases use the CC or the standard approval template. All other cases
         ' get the new-task mail.
-        If uloha.Pripad IsNot Nothing AndAlso uloha.Pripad.Typ = eTypPripadu.DoklademNaSchvalenie Then
+        If uloha.Pripad IsNot Nothing AndAlso uloha.Pripad.Typ = eTypPripadu.Schvaľovanie Then
             If CType(lAplikaciaData, AplikaciaDataEcosun).SpolocneAppData.CC Then
                 predmet = String.Format(My.Resources.Pro_EditSchvalovanie_PoziadavkaNaSchvalenieDokladuC01, uloha.Pripad.Cislo, nazovOrganizacie)
                 telo = MailyMerge.Jeden(lAplikaciaData, colUloha, "MailyMerge_PoziadavkaNaSchvalenieCC.rtf", False, False)
@@ -312,11 +312,11 @@ Public Class EditSchvalovanie
         uloha = New tUloha(UowSchvalovanie)
         Dim lZadanie As String
         Select Case StavSchvalovania
-            Case EnumStavSchvalovania.PosunutaPoziadavkaNaSchvalenie_FinalneSchvalovanie
+            Case EnumStavSchvalovania.Schválené_a_posunuté
                 lZadanie = My.Resources.Pro_Schvalovanie_PosunutaPoziadavkaNaSchvalenie
-            Case EnumStavSchvalovania.PoziadavkaNaSchvalenie_ZmenaVlaStaveky
+            Case EnumStavSchvalovania.Vyžiadané_schválenie
                 lZadanie = My.Resources.Pro_Schvalovanie_VyziadaneSchvalenie
-            Case EnumStavSchvalovania.PresunutaPoziadavkaNaSchvalenie_FinalneSchvalovanie
+            Case EnumStavSchvalovania.Presunuté
                 lZadanie = My.Resources.Pro_Schvalovanie_PresunutaPoziadavkaNaSchvalenie
             Case Else
                 lZadanie = My.Resources.Pro_Schvalovanie_PoziadavkaNaSchvalenie
@@ -432,7 +432,7 @@ Public Class EditSchvalovanie
         LayoutControlItemTyp.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 
         If CType(AplikaciaData, AplikaciaDataEcosun).SpolocneAppData.SG AndAlso Not Me.hromadneSchvalovanie Then
-            If StavSchvalovania <> EnumStavSchvalovania.PoziadavkaNaSchvalenie_ZmenaVlaStaveky AndAlso StavSchvalovania <> EnumStavSchvalovania.PresunutaPoziadavkaNaSchvalenie_FinalneSchvalovanie AndAlso StavSchvalovania <> EnumStavSchvalovania.Odmietnuté Then
+            If StavSchvalovania <> EnumStavSchvalovania.Vyžiadané_schválenie AndAlso StavSchvalovania <> EnumStavSchvalovania.Presunuté AndAlso StavSchvalovania <> EnumStavSchvalovania.Odmietnuté Then
                 If Not KontrolyPredSchvalenim() Then
                     Me.Close()
                     Exit Sub
@@ -443,7 +443,7 @@ Public Class EditSchvalovanie
         ' The order check is skipped in bulk mode. It applies to approving, forwarding and
         ' rejecting.
         If Not Me.hromadneSchvalovanie Then
-            If StavSchvalovania = EnumStavSchvalovania.Schválené Or StavSchvalovania = EnumStavSchvalovania.PosunutaPoziadavkaNaSchvalenie_FinalneSchvalovanie Or StavSchvalovania = EnumStavSchvalovania.Odmietnuté Then
+            If StavSchvalovania = EnumStavSchvalovania.Schválené Or StavSchvalovania = EnumStavSchvalovania.Schválené_a_posunuté Or StavSchvalovania = EnumStavSchvalovania.Odmietnuté Then
                 If Not KontrolaPoradiaPredSchvalenim() Then
                     Me.Close()
                     Exit Sub
@@ -451,7 +451,7 @@ Public Class EditSchvalovanie
             End If
         End If
 
-        If Me.StavSchvalovania = EnumStavSchvalovania.PoziadavkaNaSchvalenie Then
+        If Me.StavSchvalovania = EnumStavSchvalovania.Na_schválenie Then
             Dim pripad As tPripad
             If ParentObject.GetType Is GetType(tPripad) Then
                 pripad = CType(ParentObject, tPripad)
@@ -655,7 +655,7 @@ Public Class EditSchvalovanie
         ' Each call gets a new GUID folder, so the fixed file name does not clash between runs.
         Dim dokument As String = Path.Combine(lAplikaciaData.Cesty.TempNewGuid, "SumarSchvalovacichPripadov.xlsx")
 
-        wb.SaveDocument(dokument, DocumentFormat.OpenXml)
+        wb.SaveDocument(dokument, DevExpress.Spreadsheet.DocumentFormat.OpenXml)
 
         Dim fileList As New List(Of System.IO.FileInfo)()
         Dim fileInfo As System.IO.FileInfo = New System.IO.FileInfo(dokument)

@@ -103,9 +103,9 @@ Partial Public Class EditTypDokladu
 
 #Enable Warning IDE1006 ' Benennungsstile
 
-  Private DataSourcePreNulovu As System.Windows.Forms.BindingSource = Nothing
-  Private DataSourcePreZakladnuZnizenu As System.Windows.Forms.BindingSource = Nothing
-  Private DataSourcePreZakladnuZnizenu2 As System.Windows.Forms.BindingSource = Nothing
+  Private DataSourcePreNulovu As XPCollectionSun = Nothing
+  Private DataSourcePreZakladnuZnizenu As XPCollectionSun = Nothing
+  Private DataSourcePreZakladnuZnizenu2 As XPCollectionSun = Nothing
   Private DataSourcePreAgendu As System.Windows.Forms.BindingSource = Nothing
   Private DataSourcePrePokladnu As System.Windows.Forms.BindingSource = Nothing
 

@@ -35,7 +35,7 @@ Partial Public Class EditTypDokladu
                 ' swaps the cash desk list for penny-journal agendas with Kod PD.
                 If JeHotovostnyPrijem(lTypPohybu) Then
                     If CType(AplikaciaData, AplikaciaDataEcosun).Licencie.AppJU Then
-                        BindXpoLookupView(BLookUpEditPokladna, "Cislo", GetView(Of tAgendaPenaznyDennik)(CriteriaOperator.Parse(String.Format("{0} = ?", "Kod"), eJUagenda.PD), Nothing), "AgendaPenaznydennik!", {"Cislo", "Nazov"}, 0)
+                        BindXpoLookupView(BLookUpEditPokladna, "Cislo", GetView(Of tAgendaPenaznyDennik)(CriteriaOperator.Parse(String.Format("{0} = ?", "Kod"), eJUagenda.Pokladna), Nothing), "AgendaPenaznydennik!", {"Cislo", "Nazov"}, 0)
                     Else
                         BindXpoLookupView(BLookUpEditPokladna, "Cislo", GetView(Of tPokladna)(Nothing, Nothing), "Pokladna!", {"Cislo", "Nazov"}, 0)
                     End If
@@ -291,29 +291,29 @@ Partial Public Class EditTypDokladu
     ''' own, so any mix of levels can be removed.
     ''' </summary>
     Private Sub OdstranCenoveHladiny(ByVal lVydavatZaCenu As bImageComboBoxEdit)
-        If NastaveniaOasis.CharakterCeny1 = eCharakterCeny.PrislusiLen Then
-            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena1)
+        If NastaveniaOasis.CharakterCeny1 = eCharakterCeny.Nepoužívať Then
+            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena_1)
         End If
-        If NastaveniaOasis.CharakterCeny2 = eCharakterCeny.PrislusiLen Then
-            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena2)
+        If NastaveniaOasis.CharakterCeny2 = eCharakterCeny.Nepoužívať Then
+            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena_2)
         End If
-        If NastaveniaOasis.CharakterCeny3 = eCharakterCeny.PrislusiLen Then
-            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena3)
+        If NastaveniaOasis.CharakterCeny3 = eCharakterCeny.Nepoužívať Then
+            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena_3)
         End If
-        If NastaveniaOasis.CharakterCeny4 = eCharakterCeny.PrislusiLen Then
-            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena4)
+        If NastaveniaOasis.CharakterCeny4 = eCharakterCeny.Nepoužívať Then
+            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena_4)
         End If
-        If NastaveniaOasis.CharakterCeny5 = eCharakterCeny.PrislusiLen Then
-            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena5)
+        If NastaveniaOasis.CharakterCeny5 = eCharakterCeny.Nepoužívať Then
+            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena_5)
         End If
-        If NastaveniaOasis.CharakterCeny6 = eCharakterCeny.PrislusiLen Then
-            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena6)
+        If NastaveniaOasis.CharakterCeny6 = eCharakterCeny.Nepoužívať Then
+            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena_6)
         End If
-        If NastaveniaOasis.CharakterCeny7 = eCharakterCeny.PrislusiLen Then
-            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena7)
+        If NastaveniaOasis.CharakterCeny7 = eCharakterCeny.Nepoužívať Then
+            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena_7)
         End If
-        If NastaveniaOasis.CharakterCeny8 = eCharakterCeny.PrislusiLen Then
-            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena8)
+        If NastaveniaOasis.CharakterCeny8 = eCharakterCeny.Nepoužívať Then
+            lVydavatZaCenu.OdstranItem(eAkaCenaTyp.Cena_8)
         End If
     End Sub
 

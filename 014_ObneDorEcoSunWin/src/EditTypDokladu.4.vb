@@ -23,7 +23,7 @@ Partial Public Class EditTypDokladu
         Me.BindImageComboBoxEditEnum(BImageComboBoxEditFormaUhrady, GetType(eFormaUhrady), "FormaUhrady", False)
         ' Runs after the enum binding, because that binding fills the items. These payment forms
         ' cannot be picked for a document type.
-        BImageComboBoxEditFormaUhrady.OdstranItem(eFormaUhrady.Dobierka, eFormaUhrady.DokumentovyAkreditiv, eFormaUhrady.HotovostnaUhrada, eFormaUhrady.Undefined)
+        BImageComboBoxEditFormaUhrady.OdstranItem(eFormaUhrady.DOB, eFormaUhrady.HOT)
         ' Must be set before the own-address lookup further down, which reads
         ' VlastnaOrganizacia.AdresyAll from it.
         NastaveniaOasis = CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis
@@ -183,8 +183,8 @@ Partial Public Class EditTypDokladu
 
         ' Display and value member are the same property, so the stored value is the VAT ID text
         ' itself, not an object reference.
-        BLookUpEditICDPH.Properties.DisplayMember = tFa.Fields.IcDPH.PropertyName
-        BLookUpEditICDPH.Properties.ValueMember = tFa.Fields.IcDPH.PropertyName
+        BLookUpEditICDPH.Properties.DisplayMember = NameOf(IcDPHforList.IcDPH)
+        BLookUpEditICDPH.Properties.ValueMember = NameOf(IcDPHforList.IcDPH)
         ' OnPropertyChanged writes each change to the object immediately, not on validation.
         BLookUpEditICDPH.DataBindings.Add("EditValue", EditCollection, tDokladTyp.Fields.ICDPH.PropertyName, True, DataSourceUpdateMode.OnPropertyChanged)
         BLookUpEditICDPH.Properties.DataSource = CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.VlastnaOrganizaciaFromUnit(EditUnitOfWork).ICDPHAll
@@ -267,7 +267,7 @@ Partial Public Class EditTypDokladu
         Dim CriteriaCiselnyRad As CriteriaOperator = CriteriaOperator.Parse("TypPohybu.Kod >=200 AND TypPohybu.Kod < 250 AND (isnull(Neplatny) OR Neplatny = False)")
         Dim XpcDokladPreFVs1 As New XPCollectionSun(EditUnitOfWork, GetType(tDokladTyp), CriteriaCiselnyRad)
 
-        Me.BindXpoLookup(BLookUpEditXpcDokladPreFV, "KodNazov", XpcDokladPreFVs1, tDokladTyp.Fields.DokladPreFV.PropertyName & "!", {tDokladTyp.Fields.Kod.PropertyName, tDokladTyp.Fields.Nazov.PropertyName}, EditCollection, 0)
+        Me.BindXpoLookup(BLookUpEditXpcDokladPreFV, "KodNazov", XpcDokladPreFVs1, tDokladTyp.Fields.DokladPreFV.PropertyName & "!", {tDokladTyp.Fields.Kod.PropertyName, tDokladTyp.Fields.Nazov.PropertyName}, 0)
 
         If (EditObjectDokladTyp?.TypPohybu?.Kod = 204) AndAlso Not DirectCast(EditObjectDokladTyp, tDokladTyp).AplikaciaDataEcoSun.AktualneDatoveProstredie.JeRemote = True Then
             ExtensionsControl.SetVisibility(layPriUkladaniDokladuNerobitPrepocetSkladu, True, True)

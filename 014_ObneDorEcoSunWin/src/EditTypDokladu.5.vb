@@ -118,7 +118,7 @@ Partial Public Class EditTypDokladu
         If pDruh IsNot Nothing Then
             ' Number series for the movement's own Tpoh are offered, plus undefined series usable
             ' with any type.
-            ColCiselnyRad.Criteria = CriteriaOperator.Parse(String.Format("({0} = ?) Or ({1} = ?)", "Tpoh", "Tpoh"), pDruh.Tpoh, eTpoh.Nedefinovany)
+            ColCiselnyRad.Criteria = CriteriaOperator.Parse(String.Format("({0} = ?) Or ({1} = ?)", "Tpoh", "Tpoh"), pDruh.Tpoh, eTpoh.ALL)
 
         Else
             ' With no movement type the series list is not filtered.

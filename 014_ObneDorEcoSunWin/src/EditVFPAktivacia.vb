@@ -58,7 +58,7 @@ Public Class EditVfpAktivacia
 
         ' A valid ID is still refused unless its ICO hash matches this organisation's ICO, so a
         ' code from another customer never yields a key.
-        If IDINfo.HashICO <> EditObjectAktivacia.Organizacia.ICO.Hash Then
+        If IDINfo.HashICO <> Matematicke.Hash(EditObjectAktivacia.Organizacia.ICO) Then
             EditObjectAktivacia.Moduly = "ID kľúč nie je pre zadané IČO zákazníka!"
             BindingContext(EditCollection).EndCurrentEdit()
 

@@ -94,7 +94,7 @@ Partial Class FormRALRAREXFilterReportSpravcuHTML
         Me.UPanelGridVyjazdFilter.filteringUIContext = Nothing
         Me.UPanelGridVyjazdFilter.FormatColumnsDict = Nothing
         Me.UPanelGridVyjazdFilter.GridID = Nothing
-        Me.UPanelGridVyjazdFilter.GridStatusBar = ObneDor.Fw.Win.eSBZobrazenie.ziadny
+        Me.UPanelGridVyjazdFilter.GridStatusBar = ObneDor.Fw.Win.Moznosti.Skryt
         Me.UPanelGridVyjazdFilter.IsLinqDatasource = False
         Me.UPanelGridVyjazdFilter.jePrezeraciMod = False
         Me.UPanelGridVyjazdFilter.KontrolovatChybneSumare = False

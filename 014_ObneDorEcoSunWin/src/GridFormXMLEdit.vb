@@ -55,7 +55,7 @@ Public Class GridFormXMLEdit
     If My.Computer.FileSystem.FileExists(xmlFIle) Then
       If (System.IO.File.GetAttributes(xmlFIle) And (System.IO.FileAttributes.ReadOnly)) = (System.IO.FileAttributes.ReadOnly) Then
         jezamknuty = True
-        ObneDor.Fw.Win.Info.OznamSourcesafe(ObneDor.Fw.Base.eVypisSoukomDat.XML, xmlFIle, ml_string _
+        ObneDor.Fw.Win.Info.OznamSourcesafe(1, xmlFIle, ml_string _
                                             (1045, "Skúste odstrániť tento zámok"))
       Else
         ' A writable file is still locked outside developer mode; a missing file leaves the dialog

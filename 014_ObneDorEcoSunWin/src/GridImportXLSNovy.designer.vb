@@ -53,7 +53,7 @@ Partial Class GridImportXLSNovy
         Me.UPanelGridImportXls.filteringUIContext = Nothing
         Me.UPanelGridImportXls.FormatColumnsDict = Nothing
         Me.UPanelGridImportXls.GridID = Nothing
-        Me.UPanelGridImportXls.GridStatusBar = ObneDor.Fw.Win.uStatusBarNew.RiadkovyStatus.Nezobrazovat
+        Me.UPanelGridImportXls.GridStatusBar = ObneDor.Fw.Win.Moznosti.Skryt
         Me.UPanelGridImportXls.IsLinqDatasource = False
         Me.UPanelGridImportXls.jePrezeraciMod = False
         Me.UPanelGridImportXls.LinqIFSource = Nothing

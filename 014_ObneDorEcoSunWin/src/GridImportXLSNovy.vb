@@ -40,7 +40,7 @@ Public Class GridImportXLSNovy
         Dim whereclause = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? ", "Aplikacia"), oImportXLSObject.aplikaciaTyp)
         ' nedefinovane means every import kind is shown. Any other value narrows the list to that
         ' kind.
-        If (oImportXLSObject.TypFiltraDokladov <> EcoSun.Data.TypExcelImportu.nedefinovane) Then
+        If (oImportXLSObject.TypFiltraDokladov <> EcoSun.Data.TypExcelImportu.XlsImportVsetky) Then
             whereclause = DevExpress.Data.Filtering.CriteriaOperator.And(whereclause, DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? ", "Typ"), oImportXLSObject.TypFiltraDokladov))
         End If
 

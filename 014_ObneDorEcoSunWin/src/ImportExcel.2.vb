@@ -36,7 +36,7 @@ Partial Public Class ImportExcel : Inherits ImportXlsDX
     ''' </summary>
     ''' <remarks></remarks>
     Public objekt As XPObjectObneDor
-    Public nTypExcelImportu As TypExcelImportu = TypExcelImportu.Nedefinovany
+    Public nTypExcelImportu As TypExcelImportu = TypExcelImportu.XlsImportVsetky
 
     ''' <summary>
     ''' Number greater then zero = error in Import

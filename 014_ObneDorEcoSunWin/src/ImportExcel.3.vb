@@ -426,13 +426,13 @@ Partial Public Class ImportExcel
                 ' value. Description, serial number, priority, dates, price, warranty and contract
                 ' number are always overwritten, so empty cells reset them on an existing device.
                 If Not String.IsNullOrEmpty(lKartaCislo) Then
-                    lZariad.Kategoria = DatoveFunkcieEcosun.GetKategoriaZariadByCislo(lKartaCislo, lKartaNazov, uow)
+                    lZariad.Kategoria = DatoveFunkcieEcosun.GetKategoriaZariadByCislo(lKartaCislo, lKartaNazov, uow, True)
                 End If
                 If Not String.IsNullOrEmpty(lForma) Then
-                    lZariad.Forma = DatoveFunkcieEcosun.GetFormaZariadByNazov(lForma, uow)
+                    lZariad.Forma = DatoveFunkcieEcosun.GetFormaZariadByNazov(lForma, uow, True)
                 End If
                 If Not String.IsNullOrEmpty(lTech) Then
-                    lZariad.Technik = DatoveFunkcieEcosun.GetUzivatelByLoginMeno(lTech, uow)
+                    lZariad.Technik = DatoveFunkcieEcosun.GetUzivatelByLoginMeno(lTech, uow, True)
                 End If
                 If Not String.IsNullOrEmpty(lNazov) Then
                     lZariad.Nazov = Left(lNazov, oAplikaciaData.GetMaxPropertySize(GetType(tZariadenie), NameOf(tZariadenie.Nazov)))

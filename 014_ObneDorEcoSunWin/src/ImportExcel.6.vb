@@ -130,7 +130,7 @@ Partial Public Class ImportExcel
 				'Vyhladam sumu faktury v RZS v agende pohladavky - počítam s Poliom CmPredpis 
 				Dim saldoFa As tSaldo = Nothing
 
-				saldoFa = uof.FindObject(Of tSaldo)(CriteriaOperator.Parse($"{NameOf(tSaldo.VarSymbol)} = ? and {NameOf(tSaldo.CisloDokladu)} = ? and {NameOf(tSaldo.Agenda)} = ? and {NameOf(tSaldo.Typ)} = ? and {NameOf(tSaldo.CudziaMena)} = ? and {NameOf(tSaldo.Mena)}.{NameOf(tMena.KodMeny)} = ?", cisloFa, cisloFa, eSaldoAgenda.Pohladavky, eTypNorritec.Pohľadávky, True, "CZK"))
+				saldoFa = uof.FindObject(Of tSaldo)(CriteriaOperator.Parse($"{NameOf(tSaldo.VarSymbol)} = ? and {NameOf(tSaldo.CisloDokladu)} = ? and {NameOf(tSaldo.Agenda)} = ? and {NameOf(tSaldo.Typ)} = ? and {NameOf(tSaldo.CudziaMena)} = ? and {NameOf(tSaldo.Mena)}.{NameOf(tMena.KodMeny)} = ?", cisloFa, cisloFa, eSaldoAgenda.FaktúryVystavené, eTypNorritec.Pohľadávky, True, "CZK"))
 
 				If saldoFa Is Nothing Then
 					nenajdeneNorritec = String.Concat(nenajdeneNorritec, vbCrLf, "Číslo FA: ", cisloFa,

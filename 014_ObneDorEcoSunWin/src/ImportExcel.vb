@@ -12,7 +12,7 @@ Public Class ImportXLSObject
     Public typImportu As Integer = 0
     Public objekt As Fw.Data.XPObjectObneDor
     Public objekt2typ As Type
-    Public TypFiltraDokladov As Data.TypExcelImportu
+    Public TypFiltraDokladov As Data.TypExcelImportu = Data.TypExcelImportu.XlsImportVsetky
 
     Public Sub New(laplikaciawin As AplikaciaWin, ltypaplikace As Fw.Base.eAplikaciaTyp, lobjekt As Fw.Data.XPObjectObneDor, Optional lobjekt2typ As Type = Nothing)
         objekt = lobjekt

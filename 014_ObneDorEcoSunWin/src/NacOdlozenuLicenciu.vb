@@ -31,11 +31,11 @@ Public Class NacOdlozenuLicenciu
     Private Sub BSimpleButtonZrus_Click(sender As Object, e As EventArgs) Handles BSimpleButtonOK.Click
         DialogResult = Windows.Forms.DialogResult.OK
         If BRadioGroup1.EditValue = 1 Then
-            AkeMamKluce = eakyTypKlucaVyber.klucplny
+            AkeMamKluce = eakyTypKlucaVyber.Plny
         ElseIf BRadioGroup1.EditValue = 2 Then
-            AkeMamKluce = eakyTypKlucaVyber.bolnrupiltxthodnoty
+            AkeMamKluce = eakyTypKlucaVyber.Casovy
         ElseIf BRadioGroup1.EditValue = 0 Then
-            AkeMamKluce = eakyTypKlucaVyber.nicnebolonaplikacia
+            AkeMamKluce = eakyTypKlucaVyber.Ziaden
         End If
         Close()
     End Sub
@@ -45,7 +45,7 @@ Public Class NacOdlozenuLicenciu
     ''' </summary>
     Private Sub BSimpleButton4_Click(sender As Object, e As EventArgs) Handles BSimpleButtonZrus.Click
         DialogResult = Windows.Forms.DialogResult.Cancel
-        AkeMamKluce = eakyTypKlucaVyber.nicnebolonaplikacia
+        AkeMamKluce = eakyTypKlucaVyber.Ziaden
         Close()
     End Sub
 
@@ -53,22 +53,22 @@ Public Class NacOdlozenuLicenciu
         LayoutControlItem1.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
         ' Both keys exist, so both options are enabled and the second item is preselected.
-        If pomAkeMamKluce = eakyTypKlucaVyber.kluc Then
+        If pomAkeMamKluce = eakyTypKlucaVyber.Oba Then
             BRadioGroup1.Properties.Items(0).Enabled = True
             BRadioGroup1.Properties.Items(1).Enabled = True
             BRadioGroup1.EditValue = BRadioGroup1.Properties.Items(1).Value
             BRadioGroup1.SelectedIndex = 2
-        ElseIf pomAkeMamKluce = eakyTypKlucaVyber.bolnrupiltxthodnoty Then
+        ElseIf pomAkeMamKluce = eakyTypKlucaVyber.Casovy Then
             BRadioGroup1.Properties.Items(0).Enabled = False
             BRadioGroup1.Properties.Items(1).Enabled = True
             BRadioGroup1.SelectedIndex = 2
             BRadioGroup1.EditValue = BRadioGroup1.Properties.Items(1).Value
-        ElseIf pomAkeMamKluce = eakyTypKlucaVyber.klucplny Then
+        ElseIf pomAkeMamKluce = eakyTypKlucaVyber.Plny Then
             BRadioGroup1.Properties.Items(0).Enabled = True
             BRadioGroup1.Properties.Items(1).Enabled = False
             BRadioGroup1.SelectedIndex = 1
             BRadioGroup1.EditValue = BRadioGroup1.Properties.Items(0).Value
-        ElseIf pomAkeMamKluce = eakyTypKlucaVyber.nicnebolonaplikacia Then
+        ElseIf pomAkeMamKluce = eakyTypKlucaVyber.Ziaden Then
             ' No key exists, so the choice is hidden and EditValue 0 makes OK return
             ' nicnebolonaplikacia.
             LayoutControlItem1.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never

@@ -40,7 +40,7 @@ Public MustInherit Class TerminalEan
     ''' build, and every later call returns the same list whatever it passes. Each entry is
     ''' {source path, column name in the view}, and readers of the view use the column name.
     ''' </summary>
-    Private Default ReadOnly Property ZoznamKartaViewProperties(ByVal pAkaCena As eAkaCenaTyp, ByVal pNeviazany As Boolean) As List(Of String())
+    Private ReadOnly Property ZoznamKartaViewProperties(ByVal pAkaCena As eAkaCenaTyp, ByVal pNeviazany As Boolean) As List(Of String())
         Get
             If Me._ZoznamKartaViewProperties Is Nothing Then
                 Me._ZoznamKartaViewProperties = New List(Of String())
@@ -59,18 +59,18 @@ Public MustInherit Class TerminalEan
                 Me._ZoznamKartaViewProperties.Add(New String() {String.Format("{0}.{1}", NameOf(tKarta.SkladovaPozicia), NameOf(tSkladovaPozicia.Nazov)), String.Format("{0}.{1}", NameOf(tKarta.SkladovaPozicia), NameOf(tSkladovaPozicia.Nazov))})
                 ' The value fetched is the unit's Konstanta, but the column is named
                 ' Katalog.PrijmovaMJ, after the unit reference. Readers must use that name.
-                Me._ZoznamKartaViewProperties.Add(New String() {String.Format("{0}.{1}.{2}", NameOf(tKarta.Katalog), NameOf(tKatalog.PrijmovaMJ), NameOf(tMJ.Konstanta)), String.Format("{0}.{1}", NameOf(tKarta.Katalog), NameOf(tKatalog.PrijmovaMJ))})
-                Me._ZoznamKartaViewProperties.Add(New String() {String.Format("{0}.{1}.{2}", NameOf(tKarta.Katalog), NameOf(tKatalog.VydajovaMJ), NameOf(tMJ.Konstanta)), String.Format("{0}.{1}", NameOf(tKarta.Katalog), NameOf(tKatalog.VydajovaMJ))})
+                Me._ZoznamKartaViewProperties.Add(New String() {String.Format("{0}.{1}.{2}", NameOf(tKarta.Katalog), NameOf(tKatalog.PrijmovaMJ), NameOf(tMjPV.Konstanta)), String.Format("{0}.{1}", NameOf(tKarta.Katalog), NameOf(tKatalog.PrijmovaMJ))})
+                Me._ZoznamKartaViewProperties.Add(New String() {String.Format("{0}.{1}.{2}", NameOf(tKarta.Katalog), NameOf(tKatalog.VydajovaMJ), NameOf(tMjPV.Konstanta)), String.Format("{0}.{1}", NameOf(tKarta.Katalog), NameOf(tKatalog.VydajovaMJ))})
 
                 ' Publishes the persistent type name under the column ObjectType.
-                Me._ZoznamKartaViewProperties.Add(New String() {NameOf(XPObject.ObjectType) & "." & NameOf(XPObjectType.TypeName), NameOf(XPObject.ObjectType)})
+                Me._ZoznamKartaViewProperties.Add(New String() {"ObjectType.TypeName", "ObjectType"})
 
                 If pNeviazany Then
                     ' Both branches publish the same column names (CenaBezNakup, CenaDphNakup,
                     ' CenaBezPredaj, CenaDphPredaj, CenaSkladova). Readers therefore need not
                     ' know whether the prices come from the card or from the catalogue item.
-                    Me._ZoznamKartaViewProperties.Add(New String() {NameOf(tKarta.CenaNakupBezDphNeviazana), "CenaBezNakup"})
-                    Me._ZoznamKartaViewProperties.Add(New String() {NameOf(tKarta.CenaNakupSDphNeviazana), "CenaDphNakup"})
+                    Me._ZoznamKartaViewProperties.Add(New String() {NameOf(tKarta.CenaNakupBezDph), "CenaBezNakup"})
+                    Me._ZoznamKartaViewProperties.Add(New String() {NameOf(tKarta.CenaNakupSDph), "CenaDphNakup"})
                     ' The enum's integer value is put straight into the property name, so
                     ' every member from Cena1 to Cena8 needs a matching CenaBezDph<n>Neviazana
                     ' and CenaDph<n>Neviazana property on tKarta.
@@ -268,9 +268,9 @@ Public MustInherit Class TerminalEan
         ' Any price type outside Cena1 to Cena8 falls back to Cena1. This keeps the generated
         ' price property names in the range the column list expects.
         Select Case pAkaCena
-            Case eAkaCenaTyp.Cena1 To eAkaCenaTyp.Cena8
+            Case eAkaCenaTyp.Cena_1 To eAkaCenaTyp.Cena_8
             Case Else
-                pAkaCena = eAkaCenaTyp.Cena1
+                pAkaCena = eAkaCenaTyp.Cena_1
         End Select
 
         ' pSklad must not be Nothing.
@@ -278,7 +278,7 @@ Public MustInherit Class TerminalEan
         ' Includes cards whose validity is Aktivna, Dobeh or Vypredaj, and also cards with no
         ' validity set.
         lCritPlatnost = CriteriaOperator.Parse(String.Format("({0} = ?) Or ({1} = ?) Or ({2} = ?) Or (IsNullOrEmpty({3}))", NameOf(tKarta.PlatnostKarty), NameOf(tKarta.PlatnostKarty), NameOf(tKarta.PlatnostKarty), NameOf(tKarta.PlatnostKarty)),
-                                               ePlatnostKarty.Aktivna, ePlatnostKarty.Dobeh, ePlatnostKarty.Vypredaj)
+                                               ePlatnostKarty.PlatnaKarta, ePlatnostKarty.NeplatnaPoVypredani, ePlatnostKarty.Neobjednavat)
         lView = New XpViewSun(pUow, GetType(tKarta), String.Empty, lCritSklad And lCritPlatnost)
 
         ' The warehouse's Neviazany flag selects card-level prices instead of catalogue
@@ -295,9 +295,9 @@ Public MustInherit Class TerminalEan
         Dim lView As XpViewSun
 
         Select Case pAkaCena
-            Case eAkaCenaTyp.Cena1 To eAkaCenaTyp.Cena8
+            Case eAkaCenaTyp.Cena_1 To eAkaCenaTyp.Cena_8
             Case Else
-                pAkaCena = eAkaCenaTyp.Cena1
+                pAkaCena = eAkaCenaTyp.Cena_1
         End Select
 
         ' pKarta.Sklad must not be Nothing.
@@ -326,13 +326,13 @@ Public MustInherit Class TerminalEan
         ' DodavatelOdberatel partners count on either side.
         If pOdberatelia AndAlso pDodavatelia Then
             lCritTyp = CriteriaOperator.Parse(String.Format("({0} = ?) Or ({1} = ?) Or ({2} = ?)", NameOf(tOrganizacia.TypPartnera), NameOf(tOrganizacia.TypPartnera), NameOf(tOrganizacia.TypPartnera)),
-                                              EnumTypPartnera.Odberatel, EnumTypPartnera.Dodavatel, EnumTypPartnera.DodavatelOdberatel)
+                                              EnumTypPartnera.Odberatel, EnumTypPartnera.Dodavatel, EnumTypPartnera.Spolu)
         ElseIf pOdberatelia AndAlso Not pDodavatelia Then
             lCritTyp = CriteriaOperator.Parse(String.Format("({0} = ?) Or ({1} = ?)", NameOf(tOrganizacia.TypPartnera), NameOf(tOrganizacia.TypPartnera)),
-                                              EnumTypPartnera.Odberatel, EnumTypPartnera.DodavatelOdberatel)
+                                              EnumTypPartnera.Odberatel, EnumTypPartnera.Spolu)
         ElseIf Not pOdberatelia AndAlso pDodavatelia Then
             lCritTyp = CriteriaOperator.Parse(String.Format("({0} = ?) Or ({1} = ?)", NameOf(tOrganizacia.TypPartnera), NameOf(tOrganizacia.TypPartnera)),
-                                              EnumTypPartnera.Dodavatel, EnumTypPartnera.DodavatelOdberatel)
+                                              EnumTypPartnera.Dodavatel, EnumTypPartnera.Spolu)
         ElseIf Not pOdberatelia AndAlso Not pDodavatelia Then
             ' With neither side requested, the criterion is the constant False and the view is
             ' empty. A Nothing criterion would instead drop the type filter from the And
@@ -588,7 +588,7 @@ Public MustInherit Class TerminalEan
                 lVybraneDoklady = New List(Of T)
                 ' Takes the documents in pUow marked with OznacX = "X", whatever the grid
                 ' shows or has selected.
-                Dim lZnacky As New XPCollectionSun(Of T)(pUow, CriteriaOperator.Parse(String.Format("{0} = ?", NameOf(tObjektSunSpravca.OznacX)), {"X"}))
+                Dim lZnacky As New XPCollectionSun(Of T)(pUow, CriteriaOperator.Parse(String.Format("{0} = ?", "OznacX"), {"X"}))
                 For Each iDoklad In lZnacky
                     lVybraneDoklady.Add(iDoklad)
                 Next

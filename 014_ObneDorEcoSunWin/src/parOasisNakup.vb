@@ -36,7 +36,7 @@ Public Class parOasisNakup
 
         ' At load, the option to change sale prices after entry is shown only for the
         ' ZmenajListokPriceTag method, whatever the checkbox state.
-        BLayoutControlItem4.Visibility = If(ADE.Nastavenia.UzivatelOasis.ZmenuCenyPredCenyVykonatPodla = eZmenaCenyNakupu.ZmenajListokPriceTag, LayoutVisibility.Always, LayoutVisibility.Never)
+        BLayoutControlItem4.Visibility = If(ADE.Nastavenia.UzivatelOasis.ZmenuCenyPredCenyVykonatPodla = eZmenaCenyNakupu.PoslednaNakupCenaON, LayoutVisibility.Always, LayoutVisibility.Never)
 
         ' This runs after the bindings so that the checkbox already holds the stored value; in
         ' design mode nothing is bound and the dependent fields stay hidden.

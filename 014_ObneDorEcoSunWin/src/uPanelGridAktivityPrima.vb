@@ -20,7 +20,7 @@ Public Class uPanelGridAktivityPrima
     Public Overrides Sub PoInit()
         MyBase.PoInit()
         ' Oldest first by creation date.
-        ZapniVlastneUtriedenie(GridView, True, "LogDatumVytvorenia", False, False, DevExpress.Data.ColumnSortOrder.Ascending)
+        uPanelSortGrid.ZapniVlastneUtriedenie(GridView, True, "LogDatumVytvorenia", False, False, DevExpress.Data.ColumnSortOrder.Ascending)
     End Sub
 
     Public Overrides Sub ConnectPanelDataSource(ByVal PanelGrid As uPanelGrid)

@@ -354,7 +354,7 @@ Public Class uPanelGridPenaznyDennik
         dr.AddRange(nr)
 
         'doplnit doklady
-        Dim pdr = (From p In New XPQuery(Of tPenaznyDennik)(luow) Where p.PohybClenenie.PrijemVydaj <> clsEnum.PrijemVydaj.None
+        Dim pdr = (From p In New XPQuery(Of tPenaznyDennik)(luow) Where p.PohybClenenie.PrijemVydaj <> eJUprijmyVydavky.Rozuctovanie
             Select New tPenaznyDennikRozuctovanie(luow,
                                                   p,
                                                   If(p.Prijem <> 0, p.Prijem, p.Vydaj),
@@ -382,7 +382,7 @@ Public Class uPanelGridPenaznyDennik
         ' A separate unit of work means nothing is saved if the user cancels the selection or the
         ' movement choice.
         Using luow As New UnitOfWorkEcoSun(ADE)
-            Dim val As XPCollectionSun = DajOznacene("Výber položiek", luow:=luow, commit:=False, potvrdit:=True, vsetky:=False, oznacovanie:=True)
+            Dim val As XPCollectionSun = DajOznacene("Výber položiek", "Vybrať", pUow:=luow, pouziAjVvolbu:=True, pouziAjVolbuVsetky:=False, potvrditNajdeneMnozstvo:=True)
             If val?.Count > 0 Then
                 Dim lpohybStr = (From pd In New XPQuery(Of tPohybCleneniePenaznyDennik)(luow) Order By pd.DruhNazov Select pd.DruhNazov).ToList
                 Dim ns = Info.VyberStringHodnotu("Zmena pohybu PD", "Nový pohyb PD", lpohybStr)

@@ -140,7 +140,7 @@ Public Class uPanelGridZariadenie
             Dim lokalita As LocationInformation = VratLokalituAsync(adresa.CelaAdresa, False).Result
 
             If lokalita IsNot Nothing Then
-                Dim poloha As tTrasa_Suradnica = tTrasa.VratSuradnicu(lokalita, adresa.Uow)
+                Dim poloha As tSuradnica = tTrasa.VratSuradnicu(lokalita, adresa.Uow)
                 adresa.Suradnica = poloha
 
                 ' Each address is committed on its own, so coordinates already found stay saved if

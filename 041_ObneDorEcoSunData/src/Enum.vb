@@ -41,6 +41,8 @@ Public Enum enumTypTerminuOdstranenia
     <Description("V texte opatrenia")> V_texte_opatrenia = 0
     <Description("Pred uvedením do prevádzky")> Pred_uvedením_do_prevádzky = 1
     <Description("K dátumu")> K_dátumu = 2
+    ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
+    <Description("Dni na odstránenie")> DniNaOdstranenie = 3
 End Enum
 
 ''' <summary>

@@ -219,6 +219,8 @@ Public Enum EnumDruhVTZ
     <System.ComponentModel.Description("Zdvíhacie")> Zdvíhacie = 60
     <System.ComponentModel.Description("Nezaradené")> Nezaradené = 70
     <System.ComponentModel.Description("Kalibrácia")> Kalibrácia = 80
+    ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Všetky")> VSETKY = 90
 End Enum
 
 ''' <summary>
@@ -232,6 +234,8 @@ Public Enum EnumDruhUTZ
     <System.ComponentModel.Description("Tlakové")> Tlakové = 40 'TUT - Tlakové
     <System.ComponentModel.Description("Zdvíhacie")> Zdvíhacie = 50 'ZUT - Zdvíhacie
     <System.ComponentModel.Description("Kontajnery")> Kontajnery = 60 'KONT - Kontajnery
+    ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
+    <System.ComponentModel.Description("Rozvádzače")> Rozvadzace = 70
 End Enum
 
 Public Enum EnumDruhZemnehoPlynu
@@ -428,6 +432,8 @@ End Structure
 Public Enum EnumGenerujPodla
     <ComponentModel.Description("Dátumu zaradenia")> zaradenia = 10
     <ComponentModel.Description("Dátumu výroby")> výroby = 20
+    ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
+    <ComponentModel.Description("Dátumu tlakovej skúšky")> TlakovaSkusky = 30
 End Enum
 
 Public Interface IStromKategorii
@@ -506,6 +512,8 @@ Public Enum EnumTypPartnera
     ''' Nezaradený at 100 has only an English description, unlike the members above it.
     ''' </summary>
     <ObneDor.Fw.Data.DescriptionEN("Omited")> Nezaradený = 100
+    ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
+    <System.ComponentModel.Browsable(False)> Suseda = 101
 End Enum
 
 Public Enum EnumTypViazaciehoProstriedku

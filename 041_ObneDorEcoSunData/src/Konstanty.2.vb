@@ -590,6 +590,11 @@ Public Enum eTypPripadu
     Ponuka = 6
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Servis - školenie")> <ObneDor.Fw.Data.DescriptionEn("Service - training")>
     ServisSkoleni = 7
+    ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Interný")> <ObneDor.Fw.Data.DescriptionEn("Internal")>
+    Interny = 8
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Klient")> <ObneDor.Fw.Data.DescriptionEn("Client")>
+    Klient = 9
 End Enum
 
 

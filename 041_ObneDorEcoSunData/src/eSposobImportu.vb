@@ -11,4 +11,9 @@ Public Enum eSposobImportu
     IbaAktualizovat
     <Description("Pridávať nové záznamy a neaktualizovať existujúce")>
     IbaPridavat
+    ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
+    <Browsable(False)> <Description("Pridávať nové záznamy")>
+    Pridaj = 3
+    <Browsable(False)> <Description("Nájsť počítadlo podľa ID")>
+    NajdiPocitadloID = 4
 End Enum

@@ -42,7 +42,6 @@ namespace DevExpress.XtraEditors.Mask
 namespace DevExpress.XtraEditors.Repository
 {
     public enum CalendarView { Default, Classic, Vista, TouchUI, ClassicNew }
-    public enum VistaCalendarViewStyle { Default, MonthView, YearView, YearsGroupView, CenturyView, QuarterView }
     /// <summary>Settings of an editor; an in-place grid column editor is one of these too.</summary>
     public partial class RepositoryItem : Component
     {

@@ -15,11 +15,11 @@ Public Class EditDennyPlanPolZariadenie
 
     Private Sub InitProperties()
 
-        BindXpoTextEdit(BTextEditNazov, NameOf(XPZamestnanecDenPlan.Nazov))
-        BindXpoTextEdit(BTextEditPopis, NameOf(XPZamestnanecDenPlan.Popis))
+        BindXpoTextEdit(BTextEditNazov, NameOf(tDennyPlanPolZariadenie.Nazov))
+        BindXpoTextEdit(BTextEditPopis, NameOf(tDennyPlanPolZariadenie.Popis))
         ' The list shows each tHS item's Cislo and Nazov columns, in that order.
-        BindXpoLookupView(BLookUpEditXpcHS, NameOf(XPZamestnanecDenPlan.Nazov), GetView(Of tHS)(Nothing, Nothing),
-                          $"{NameOf(XPZamestnanecDenPlan.HS)}!", New String() {NameOf(tHS.Cislo), NameOf(tHS.Nazov)}, 0)
+        BindXpoLookupView(BLookUpEditXpcHS, NameOf(tDennyPlanPolZariadenie.Nazov), GetView(Of tHS)(Nothing, Nothing),
+                          $"{NameOf(tDennyPlanPolZariadenie.HS)}!", New String() {NameOf(tHS.Cislo), NameOf(tHS.Nazov)}, 0)
     End Sub
 
 End Class

@@ -65,13 +65,13 @@ Public Class EditDokladCrm
         ' Only the date and number fields for this kind are bound. Load hides the unbound ones, so
         ' the two blocks must list the same fields.
         If DruhDokladuCrm = Data.DruhDokladuCrm.FA Then
-            BImageComboBoxEdit1.OdstranItem(TypDokladuCrm.CDocInvoice, TypDokladuCrm.CDocCreditNote)
+            BImageComboBoxEdit1.OdstranItem(TypDokladuCrm.Ov, TypDokladuCrm.Od)
             BindXpoTextEdit(BTextEditCisloFa, NameOf(tDokladyCrm.CisloFa))
             BindXpoTextEdit(BDateEditDatVystavenia, NameOf(tDokladyCrm.DatumVyst))
             BindXpoTextEdit(BDateEditDatSpl, NameOf(tDokladyCrm.DatumSplatnosti))
             BindXpoTextEdit(BDateEditDatUhrady, NameOf(tDokladyCrm.DatumUhr))
         ElseIf DruhDokladuCrm = Data.DruhDokladuCrm.obj Then
-            BImageComboBoxEdit1.OdstranItem(TypDokladuCrm.CDocOrder, TypDokladuCrm.CDocContract)
+            BImageComboBoxEdit1.OdstranItem(TypDokladuCrm.Ve, TypDokladuCrm.Pe)
             BindXpoTextEdit(BDateEditDatObjed, NameOf(tDokladyCrm.DatumObj))
             BindXpoTextEdit(BDateEditDatDodania, NameOf(tDokladyCrm.DatumDodania))
         End If
@@ -146,7 +146,7 @@ Public Class EditDokladCrm
     ''' </summary>
     Private Sub BImageComboBoxEdit1_EditValueChanged(sender As Object, e As EventArgs) Handles BImageComboBoxEdit1.EditValueChanged
         Dim typ As TypDokladuCrm = BImageComboBoxEdit1.EditValue
-        If typ = TypDokladuCrm.CDocOrder Or typ = TypDokladuCrm.CDocCreditNote Then
+        If typ = TypDokladuCrm.Ve Or typ = TypDokladuCrm.Od Then
             LayoutControlItem11.Text = "Obderateľ"
         Else : LayoutControlItem11.Text = "Dodávateľ"
         End If

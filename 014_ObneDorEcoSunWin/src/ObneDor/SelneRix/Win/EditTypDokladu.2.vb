@@ -264,7 +264,7 @@ Namespace Global.ObneDor.EcoSun.Win
             ' admits 201, 215 and every valid code from 201 up, not only the two listed in the
             ' Case. With no lDruh the comparison gives Nothing, so this block is skipped.
             If lDruh?.Kod >= 400 AndAlso lDruh?.Kod < 500 Then
-                ColProtiTyp.Criteria = CriteriaOperator.Or(ColProtiTyp.Criteria, "TypPohybu.Kod>=?  and (isnull(Neplatny) OR Neplatny = False)", 201)
+                ColProtiTyp.Criteria = CriteriaOperator.Or(ColProtiTyp.Criteria, CriteriaOperator.Parse("TypPohybu.Kod>=?  and (isnull(Neplatny) OR Neplatny = False)", 201))
             End If
         End Sub
 
