@@ -206,6 +206,9 @@ Public Enum TypExcelImportu
     XlsImportParametrovKariet = 360         ' Fenrevel_KartyPrarametre                26/11/2025
     XlsImportParametrovKarietTormero = 361    ' Fenrevel_KartyPrarametreMnk
     XlsImportPenaznyDennikPol = 400         ' =>  085000
+    ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
+    ' Typization of trainings (ImportXLSObjectCRM offers it, ImportExcel.7 ImportXlsTypizaciaSkoleni imports it).
+    TypizaciaSkoleni = 420
 End Enum
 
 #End Region

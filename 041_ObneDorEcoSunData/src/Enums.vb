@@ -220,7 +220,7 @@ Public Enum EnumDruhVTZ
     <System.ComponentModel.Description("Nezaradené")> Nezaradené = 70
     <System.ComponentModel.Description("Kalibrácia")> Kalibrácia = 80
     ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
-    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Všetky")> VSETKY = 90
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Všetky")> VSETKY = 100
 End Enum
 
 ''' <summary>
@@ -235,7 +235,7 @@ Public Enum EnumDruhUTZ
     <System.ComponentModel.Description("Zdvíhacie")> Zdvíhacie = 50 'ZUT - Zdvíhacie
     <System.ComponentModel.Description("Kontajnery")> Kontajnery = 60 'KONT - Kontajnery
     ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
-    <System.ComponentModel.Description("Rozvádzače")> Rozvadzace = 70
+    <System.ComponentModel.Description("Rozvádzače")> Rozvadzace = 80
 End Enum
 
 Public Enum EnumDruhZemnehoPlynu
@@ -433,7 +433,7 @@ Public Enum EnumGenerujPodla
     <ComponentModel.Description("Dátumu zaradenia")> zaradenia = 10
     <ComponentModel.Description("Dátumu výroby")> výroby = 20
     ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
-    <ComponentModel.Description("Dátumu tlakovej skúšky")> TlakovaSkusky = 30
+    <ComponentModel.Description("Dátumu tlakovej skúšky")> TlakovaSkusky = 40
 End Enum
 
 Public Interface IStromKategorii
@@ -513,7 +513,7 @@ Public Enum EnumTypPartnera
     ''' </summary>
     <ObneDor.Fw.Data.DescriptionEN("Omited")> Nezaradený = 100
     ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
-    <System.ComponentModel.Browsable(False)> Suseda = 101
+    <System.ComponentModel.Browsable(False)> Suseda = 120
 End Enum
 
 Public Enum EnumTypViazaciehoProstriedku

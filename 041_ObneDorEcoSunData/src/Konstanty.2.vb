@@ -592,9 +592,9 @@ Public Enum eTypPripadu
     ServisSkoleni = 7
     ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Interný")> <ObneDor.Fw.Data.DescriptionEn("Internal")>
-    Interny = 8
+    Interny = 40
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Klient")> <ObneDor.Fw.Data.DescriptionEn("Client")>
-    Klient = 9
+    Klient = 41
 End Enum
 
 

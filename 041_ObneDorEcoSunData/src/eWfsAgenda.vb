@@ -36,8 +36,8 @@ Public Enum eWfsAgenda
     <Description("Iná")>
     <DescriptionEN("Other")> iny = 999
     ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
-    <Description("Doklady - faktúry")> DoklFaktura = 1000
-    <Description("Doklady - objednávky")> DoklObjednavka = 1001
-    <Description("Doklady - zmluvy")> DoklZmluva = 1002
-    <Description("Cestný príkaz")> TypODCestnyPrikaz = 1003
+    <Description("Doklady - faktúry")> DoklFaktura = 1010
+    <Description("Doklady - objednávky")> DoklObjednavka = 1011
+    <Description("Doklady - zmluvy")> DoklZmluva = 1012
+    <Description("Cestný príkaz")> TypODCestnyPrikaz = 1013
 End Enum
