@@ -55,7 +55,6 @@ Partial Public Class ImportExcel : Inherits ImportXlsDX
     Private uzsapital As Boolean = False
     Private WelnedorCTT_Uzivatelia As Dictionary(Of String, tUzivatel)
     Private defdir As String = Retazce.AddBs(My.Computer.FileSystem.SpecialDirectories.MyDocuments)
-    Private _lXLSFileName As String = String.Empty
 #End Region
 
 

@@ -201,7 +201,7 @@ Partial Public Class ImportExcel
 
 #End Region
 
-	Private Property lXLSFileName As String
+	Private Property lXLSFileName As String = String.Empty
 
 	Public Sub UploadMaterialov(ByVal lOpenFileDialog As OpenFileDialog, Optional ByVal lResin As Boolean = False)
 		AplikaciaWin.MainForm.ShowProgressForm = True

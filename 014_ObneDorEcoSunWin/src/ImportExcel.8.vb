@@ -46,7 +46,7 @@ Partial Public Class ImportExcel
         AplikaciaWin.SplashInit(1000, "Import dát z Excelu", "Počítadlá", "", True, True)
 
         Dim dld = New List(Of Guid)()
-        For i = 5 To MaxPocetZaznamov
+        For i = 5 To SheetPocetRiadkov()
             lZariadenie = Nothing
             ' With SOLLEREN set, the serial number and date columns sit one column to the left.
             If oAplikaciaData.SpolocneAppData.SOLLEREN = True Then
@@ -129,7 +129,7 @@ Partial Public Class ImportExcel
 
                 ' Each counter is validated and committed on its own, so a failed counter does not
                 ' undo earlier ones. Only committed devices go into dld.
-                If uow.Validacia() Then
+                If uow.Validacia(eUowValidacia.Všetko) Then
                     pocitadlo.Save()
                     uow.CommitTransaction()
                     dld.Add(pocitadlo.Zariadenie.Oid)
