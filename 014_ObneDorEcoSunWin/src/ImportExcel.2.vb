@@ -36,7 +36,7 @@ Partial Public Class ImportExcel : Inherits ImportXlsDX
     ''' </summary>
     ''' <remarks></remarks>
     Public objekt As XPObjectObneDor
-    Public nTypExcelImportu As TypExcelImportu = TypExcelImportu.Nedefinovany
+    Public nTypExcelImportu As TypExcelImportu = TypExcelImportu.XlsImportVsetky
 
     ''' <summary>
     ''' Number greater then zero = error in Import
@@ -55,7 +55,6 @@ Partial Public Class ImportExcel : Inherits ImportXlsDX
     Private uzsapital As Boolean = False
     Private WelnedorCTT_Uzivatelia As Dictionary(Of String, tUzivatel)
     Private defdir As String = Retazce.AddBs(My.Computer.FileSystem.SpecialDirectories.MyDocuments)
-    Private _lXLSFileName As String = String.Empty
 #End Region
 
 

@@ -219,6 +219,8 @@ Public Enum EnumDruhVTZ
     <System.ComponentModel.Description("Zdvíhacie")> Zdvíhacie = 60
     <System.ComponentModel.Description("Nezaradené")> Nezaradené = 70
     <System.ComponentModel.Description("Kalibrácia")> Kalibrácia = 80
+    ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Všetky")> VSETKY = 100
 End Enum
 
 ''' <summary>
@@ -232,6 +234,8 @@ Public Enum EnumDruhUTZ
     <System.ComponentModel.Description("Tlakové")> Tlakové = 40 'TUT - Tlakové
     <System.ComponentModel.Description("Zdvíhacie")> Zdvíhacie = 50 'ZUT - Zdvíhacie
     <System.ComponentModel.Description("Kontajnery")> Kontajnery = 60 'KONT - Kontajnery
+    ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
+    <System.ComponentModel.Description("Rozvádzače")> Rozvadzace = 80
 End Enum
 
 Public Enum EnumDruhZemnehoPlynu
@@ -428,6 +432,8 @@ End Structure
 Public Enum EnumGenerujPodla
     <ComponentModel.Description("Dátumu zaradenia")> zaradenia = 10
     <ComponentModel.Description("Dátumu výroby")> výroby = 20
+    ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
+    <ComponentModel.Description("Dátumu tlakovej skúšky")> TlakovaSkusky = 40
 End Enum
 
 Public Interface IStromKategorii
@@ -508,6 +514,8 @@ Public Enum EnumTypPartnera
     <ObneDor.Fw.Data.DescriptionEN("Omited")> Nezaradený = 100
     ' Code "Z" of the AldeRix partner import (AldeRixImportOrganizacii).
     <ObneDor.Fw.Data.DescriptionEN("Source")> <System.ComponentModel.Description("Zdroj")> Zdroj = 110
+    ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
+    <System.ComponentModel.Browsable(False)> Suseda = 120
 End Enum
 
 Public Enum EnumTypViazaciehoProstriedku

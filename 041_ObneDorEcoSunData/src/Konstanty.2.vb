@@ -593,6 +593,11 @@ Public Enum eTypPripadu
     ' Marketing campaigns (GridKampan lists the cases of this kind).
     <System.ComponentModel.Description("Kampaň")> <ObneDor.Fw.Data.DescriptionEn("Campaign")>
     Kampan = 20
+    ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Interný")> <ObneDor.Fw.Data.DescriptionEn("Internal")>
+    Interny = 40
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Klient")> <ObneDor.Fw.Data.DescriptionEn("Client")>
+    Klient = 41
 End Enum
 
 
