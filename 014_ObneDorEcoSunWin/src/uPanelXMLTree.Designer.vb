@@ -110,7 +110,7 @@ Partial Class uPanelXMLTree
         Me.nazov.Name = "nazov"
         Me.nazov.OptionsColumn.AllowEdit = False
         Me.nazov.OptionsColumn.ReadOnly = True
-        Me.nazov.UnboundType = DevExpress.XtraTreeList.Data.UnboundColumnType.[String]
+        Me.nazov.UnboundType = DevExpress.Data.UnboundColumnType.[String]
         '
         'popis
         '

@@ -244,11 +244,11 @@ Public Class uPanelXMLTree
     ''' </summary>
     Private Sub Treelist1_CustomDrawNodeCell(sender As Object, e As DevExpress.XtraTreeList.CustomDrawNodeCellEventArgs) Handles bTreeList1.CustomDrawNodeCell
         If e.Node.HasChildren Then
-            e.Appearance.FontStyleDelta = Drawing.FontStyle.Bold
+            e.Appearance.FontStyleDelta = System.Drawing.FontStyle.Bold
             e.Handled = False
         Else
             If e.Column.FieldName = "Popis" Then
-                e.Appearance.ForeColor = Drawing.Color.DarkBlue
+                e.Appearance.ForeColor = System.Drawing.Color.DarkBlue
                 e.Handled = False
             Else
             End If

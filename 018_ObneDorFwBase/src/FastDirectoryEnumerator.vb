@@ -2,7 +2,7 @@ Imports System.IO
 
 ''' <summary> Lists the files of a folder by name pattern (the names only, without reading file details). </summary>
 Public Class FastDirectoryEnumerator
-    Public Shared Function GetFilesArray(ByVal path As String, ByVal searchPattern As String, ByVal searchOption As SearchOption) As String()
+    Public Shared Function GetFilesArray(ByVal path As String, Optional ByVal searchPattern As String = "*", Optional ByVal searchOption As SearchOption = SearchOption.TopDirectoryOnly) As String()
         Return Directory.EnumerateFiles(path, searchPattern, searchOption).ToArray()
     End Function
     ''' <summary>The files of a folder (top level), full paths, as My.Computer.FileSystem.GetFiles gives them.</summary>

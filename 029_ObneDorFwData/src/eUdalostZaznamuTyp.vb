@@ -162,4 +162,6 @@ Public Enum eUdalostZaznamuTyp
     NEDEFINOVANY = Ziadna
     <Global.System.ComponentModel.Browsable(False)> TlacStitkyVP = 350
     <Global.System.ComponentModel.Browsable(False)> OemailFakturaMila = 351
+    ' r5c: name SaldoUpomienkyForm (014) uses for no event
+    Nezadane = Ziadna
 End Enum

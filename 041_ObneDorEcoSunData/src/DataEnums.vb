@@ -206,6 +206,8 @@ Public Enum TypExcelImportu
     XlsImportParametrovKariet = 360         ' Fenrevel_KartyPrarametre                26/11/2025
     XlsImportParametrovKarietTormero = 361    ' Fenrevel_KartyPrarametreMnk
     XlsImportPenaznyDennikPol = 400         ' =>  085000
+    ' r5c: import of unclassified UTZ equipment (ImportExcelVTZ, 014)
+    NezaradeneUTZ = 410
 End Enum
 
 #End Region
@@ -377,6 +379,8 @@ Public Enum eCharakterCeny
     <DescriptionEN("Retail")> Maloobchodná = 10
     <DescriptionEN("Combined")> Kombinovaná = 15
     <DescriptionEN("Do not use")> Nepoužívať = 20
+    ' r5c: TBGDocuxWatcher (014) names
+    BezDph = 30
 End Enum
 
 #End Region

@@ -41,6 +41,8 @@ Public Enum enumTypTerminuOdstranenia
     <Description("V texte opatrenia")> V_texte_opatrenia = 0
     <Description("Pred uvedením do prevádzky")> Pred_uvedením_do_prevádzky = 1
     <Description("K dátumu")> K_dátumu = 2
+    ' r5c: a deadline counted in days (ImportExcelVTZ, 014)
+    Dni = 3
 End Enum
 
 ''' <summary>
@@ -51,6 +53,10 @@ Public Enum enumZavaznostNedostatku
     <Description("Je schopné prevádzky po odstránení nedostatkov")> Je_schopné_prevádzky_po_odstránení_nedostatkov = 1
     <Description("Nie je schopné prevádzky")> Nie_je_schopné_prevádzky = 10
     <Description("Nie je schopné prevádzky a po odstránení nedostatkov je nutné vykonať odbornú činnosť")> Nie_je_schopné_prevádzky_a_po_odstránení_nedostatkov_je_nutné_vykonať_odbornú_činnosť = 11
+    ' r5c: severities ImportExcelVTZ (014) gives new defect kinds
+    Bezpečný = 12
+    NajdolezitejsieMalo = 13
+    V = 14
 End Enum
 
 ''' <summary>

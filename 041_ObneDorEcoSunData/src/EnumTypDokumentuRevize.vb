@@ -131,6 +131,10 @@ Public Enum EnumDruhElektrickehoZariadeniaUtz
 
     <Description("Technologické zariadenie")>
     Technologické_zariadenie = 70
+    ' r5c: kinds ImportExcelVTZ (014) reads from the sheet
+    Pevna_Pripojka = 80
+    Rozvadzac = 90
+    InverterovyZvaraciAgregat = 100
 End Enum
 
 ''' <summary>

@@ -393,6 +393,10 @@ Public Enum eDphVypocet
     Nepočítať = 20
     <Description("Zachovanie cien")> ZachovanieCien = 30
     <Description("Zdola aj zhora")> ZdolaAjZhora = 40
+    ' r5c: names TBGDocuxWatcher and VahyMettlerToledobPlus (014) use
+    POLOZKA = 50
+    DOKLAD_FENREVEL = 60
+    PlatnaCena = 70
 End Enum
 
 Public Enum eDmvZmenaSadzbyPreKategoriu

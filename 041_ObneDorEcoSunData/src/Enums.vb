@@ -38,6 +38,12 @@ Public Enum EnumTypCiselnika
     <System.ComponentModel.Description("Slaboprúdové zariadenie")> Slaboprúdové_zariadenie = 60
     <System.ComponentModel.Description("Technologické zariadenie")> Technologické_zariadenie = 70
     <System.ComponentModel.Description("VN rozvádzač alebo trafostanica")> VN_rozvádzač_alebo_trafostanica = 80
+    ' r5c: names ImportExcelVTZ (014) gives the electrical catalogue kinds
+    ElektrickeZariadenia = 90
+    Bleskozvody = 100
+    ElektrickyRozvadzac = 110
+    RozvadzaceNN = 120
+    DefiniciePrehliadokElektrickeVTZ = 130
 End Enum
 
 Public Enum EnumPracovneMedium
@@ -219,6 +225,8 @@ Public Enum EnumDruhVTZ
     <System.ComponentModel.Description("Zdvíhacie")> Zdvíhacie = 60
     <System.ComponentModel.Description("Nezaradené")> Nezaradené = 70
     <System.ComponentModel.Description("Kalibrácia")> Kalibrácia = 80
+    ' r5c: ImportExcelVTZ (014) names
+    A_OSTATNE = 90
 End Enum
 
 ''' <summary>
@@ -232,6 +240,8 @@ Public Enum EnumDruhUTZ
     <System.ComponentModel.Description("Tlakové")> Tlakové = 40 'TUT - Tlakové
     <System.ComponentModel.Description("Zdvíhacie")> Zdvíhacie = 50 'ZUT - Zdvíhacie
     <System.ComponentModel.Description("Kontajnery")> Kontajnery = 60 'KONT - Kontajnery
+    ' r5c: ImportExcelVTZ (014) names
+    NezaradeneUTZ = 70
 End Enum
 
 Public Enum EnumDruhZemnehoPlynu
@@ -428,6 +438,8 @@ End Structure
 Public Enum EnumGenerujPodla
     <ComponentModel.Description("Dátumu zaradenia")> zaradenia = 10
     <ComponentModel.Description("Dátumu výroby")> výroby = 20
+    ' r5c: ImportExcelVTZ (014) generates by the equipment type
+    TypuVTZ = 30
 End Enum
 
 Public Interface IStromKategorii

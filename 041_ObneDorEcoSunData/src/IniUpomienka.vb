@@ -2,6 +2,7 @@ Imports ObneDor.Fw.Base
 
 Public Class IniUpomienka
     Inherits IniBase
+    Implements IDisposable
     ''' <summary>
     ''' Passed to IniBase.UlozDefault when a profile is run.
     ''' </summary>
@@ -144,4 +145,7 @@ Public Class IniUpomienka
         End Set
     End Property
 
+    ' r5c: held in a Using block by SaldoUpomienkyForm (014), as Cfg is; Uloz writes and closes the file, nothing to release.
+    Public Sub Dispose() Implements IDisposable.Dispose
+    End Sub
 End Class

@@ -421,6 +421,8 @@ Public Enum eTypNorritec
     PredfaktúryPohľadávky = 2
     <System.ComponentModel.Description("Záväzky z predfaktúr")>
     PredfaktúryZáväzky = -2
+    ' r5c: uPanelGridSaldoPol (014) names
+    Zalohy = 3
 End Enum
 
 Public Enum eTypUctZavJednotka
@@ -590,6 +592,10 @@ Public Enum eTypPripadu
     Ponuka = 6
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Servis - školenie")> <ObneDor.Fw.Data.DescriptionEn("Service - training")>
     ServisSkoleni = 7
+    ' r5c: kinds GridPrevadzka, EditPripadZakazka and TBGScanWatcher (014) name
+    Prevadzka = 30
+    Internyvykaz = 31
+    Doklad = 32
 End Enum
 
 
@@ -807,6 +813,9 @@ Public Enum eStavSchvalovania
     <System.ComponentModel.Description("Finálne schválené")>
     <ObneDor.Fw.Data.DescriptionEn("Finally approved")>
     Finálne_schválené = 5
+    ' r5c: states TBGScanWatcher (014) gives new cases
+    Prijate = 6
+    Neodoslane = 7
 End Enum
 
 Public Enum eTlacDaumuNaTlacovke
@@ -936,6 +945,12 @@ Public Enum eTypUpomienky
     Pravnik = 3
     <System.ComponentModel.Description("Upomienka podľa zákaziek")>
     PodlaZakaziek = 4
+    ' r5c: reminder kinds SaldoUpomienkyForm (014) offers
+    Uhrada = 5
+    ZmierS3SKlamou = 6
+    PratelskyZmier = 7
+    Vypoved = 8
+    VyzvaNaUhradu = 9
 End Enum
 
 Public Enum eTypPreVykazSD
@@ -1054,4 +1069,10 @@ Public Enum eTpoh
     PPD = 700
     <System.ComponentModel.Description("VPD")>
     VPD = 710
+    ' r5c: movement kinds EditDorraTixTypDokladu and TBGDocuxWatcher (014) name
+    P = 800
+    V = 810
+    O = 820
+    JO = 830
+    ObjPrijata = 840
 End Enum

@@ -212,6 +212,12 @@ Public Enum ePolozkaTyp
 	DatumZml = 3
 	<DescriptionEN("Delivery date")>
 	DatumDodania
+    ' r5c: calendar entry kinds uPanelResourceTreePripadKalendar (014) colours
+    Udalost = 5
+    Ulohy = 6
+    Lehota = 7
+    Volno = 8
+    PrazdneDni = 9
 End Enum
 
 #End Region
@@ -276,6 +282,9 @@ Public Enum eMierka
 	<Description("Dni")> Dni = 0
 	<Description("Týždne")> Tyzdne = 1
 	<Description("Mesiace")> Mesiace = 2
+    ' r5c: scales ImportExcelVTZ (014) names
+    Rok = 3
+    _2000 = 4
 End Enum
 
 Public Enum eParity

@@ -8,4 +8,6 @@ Public Enum eSposobNapojeniaObj
 	Pripojit
 	<Description("Napojiť")>
 	Napojit
+    ' r5c: TBGDocuxWatcher (014) names
+    BezPrijmu = 2
 End Enum

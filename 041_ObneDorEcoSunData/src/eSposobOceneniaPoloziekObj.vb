@@ -8,4 +8,6 @@ Public Enum eSposobOceneniaPoloziekObj
 	PodlaFA
 	<Description("Podľa objednávky")>
 	PodlaOBJ
+    ' r5c: TBGDocuxWatcher (014) names
+    ZKositeru = 2
 End Enum

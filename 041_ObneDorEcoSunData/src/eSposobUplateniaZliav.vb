@@ -9,4 +9,6 @@ Public Enum eSposobUplateniaZliav
     PodlaFA
     <Description("Podľa objednávky")>
     PodlaOBJ
+    ' r5c: TBGDocuxWatcher (014) names
+    PoMnozstve = 2
 End Enum

@@ -10,4 +10,6 @@ Public Enum eStavImportuDokladu
     Importovany = 10
     <Description("Skontrolovaný")>
     Skontrolovany = 20
+    ' r5c: TBGDocuxWatcher (014) names
+    CerpalDoFinancii = 30
 End Enum

@@ -11,4 +11,8 @@ Public Enum eVfpImport
     DruhUctDokladu
     zakazky = 9
     ju_pohyby = 10
+    ' r5c: ImportZOasisu (014) names
+    Z = 11
+    O = 12
+    A = 13
 End Enum

@@ -12,4 +12,9 @@ Public Enum eWfsStav
     <DescriptionEN("Completed")> Ukončené = 4
     ' A name other files use for the member above.
     Neuspech = Zamietnuté
+    ' r5c: names GridWfsPrebiehajuce and TBGScanWatcher (014) use
+    Nespusteny = Nezahájené
+    Zablokovany = Pozdržané
+    Uzatvoreny = Ukončené
+    Anulovany = 5
 End Enum

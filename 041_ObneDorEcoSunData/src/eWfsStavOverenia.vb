@@ -14,4 +14,7 @@ Public Enum eWfsStavOverenia
     NaOverenie = Prebieha
     Overeny = Overené
     Zamietnuty = Zamietnuté
+    ' r5c: names GridWfsPrebiehajuce and TBGScanWatcher (014) use
+    Neoverovany = Nezahájené
+    PripravenyNaDalsieSpracovanie = 4
 End Enum

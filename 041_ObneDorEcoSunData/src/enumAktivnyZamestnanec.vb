@@ -7,6 +7,9 @@ Public Enum enumAktivnyZamestnanec
     <DescriptionEN("Nezadaný")> Nezadaný = 0
     <DescriptionEN("Aktívny PP")> Aktívny = 1
     <DescriptionEN("Neaktívny PP")> Neaktívny = 2
+    ' r5c: names EditOoppPracovnyProstriedok (014) uses for the members above
+    Á_áno = Aktívny
+    N_nie = Neaktívny
 End Enum
 
 Public Enum eakyTypKlucaVyber

@@ -41,6 +41,10 @@ Public Class tSablonaMail
         <ComponentModel.Description("Cenové ponuky")> CenovePonuky
         <ComponentModel.Description("Cenové dopyty")> CenoveDopyty
         <ComponentModel.Description("Zákaznícke karty")> ZakaznickeKarty
+        ' r5c: names GenerovanieMailSablonaWin (014) uses for the members above
+        Organizacia = Organizacie
+        JednostrannyZapocet = JednostranneZapocty
+        OboustrannyZapocet = VzajomneZapocty
     End Enum
 
     ''' <summary>

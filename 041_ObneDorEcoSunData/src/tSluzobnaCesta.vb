@@ -10,7 +10,7 @@ Imports ObneDor.Fw.Data
 <NazovTabulky("Služobná cesta", "Služobné cesty")>
 <TypTabulkyAttribute(TypTabulkyAttribute.Ciselnik.StrankovyNeverzovany)>
 <Aplikacia(eAplikaciaTyp.EcoSun)>
-Public Class tSluzobnaCesta
+Partial Public Class tSluzobnaCesta
 	Inherits XpoEcoSun
 
 	''' <summary>
@@ -597,7 +597,7 @@ Public Class tSluzobnaCesta
 	''' This class builds criteria operands for the properties, so filters can name them without
 	''' hand-written strings.
 	''' </summary>
-	Public Class FieldsClass
+	Partial Public Class FieldsClass
 		Inherits XPObjectBase.FieldsClass
 
 #Region "FieldName constants"

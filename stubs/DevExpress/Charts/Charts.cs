@@ -141,7 +141,7 @@ namespace DevExpress.XtraCharts
         public bool ShowInLegend { get; set; } = true;
         public void ChangeView(ViewType viewType) { ViewType = viewType; Label = LabelFor(viewType); View = ViewFor(viewType); ViewChanged?.Invoke(viewType); }
         internal Action<ViewType> ViewChanged;
-        public SeriesViewBase View { get; private set; } = new SideBySideBarSeriesView();
+        public SeriesViewBase View { get; set; } = new SideBySideBarSeriesView();
         internal static bool Is3D(ViewType v) => v.ToString().Contains("3D") || v == ViewType.ManhattanBar;
         static SeriesViewBase ViewFor(ViewType v)
         {

@@ -262,7 +262,7 @@ namespace DevExpress.XtraGrid.Columns
 {
     public enum FixedStyle { None, Left, Right }
     public enum FilterPopupMode { Default, List, CheckedList, Date, DateSmart, DateAlt, Excel, Custom }
-    public enum ColumnFilterPopupMode { Default, Classic, Excel }
+    public enum ColumnFilterPopupMode { Default, Classic, Excel, List }
     public enum AutoFilterCondition { Default, Like, Equals, Contains, BeginsWith, EndsWith, DoesNotContain, DoesNotEqual, Greater, GreaterOrEqual, Less, LessOrEqual }
     public enum ShowButtonModeEnum2 { }
     public partial class OptionsColumn

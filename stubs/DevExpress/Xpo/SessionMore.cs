@@ -10,11 +10,14 @@ using DevExpress.Xpo.Metadata;
 
 namespace DevExpress.Xpo
 {
-    /// <summary>A property descriptor of one member of a persistent class.</summary>
-    public partial class XPPropertyDescriptor : Helpers.XPPropertyDescriptorBase
+    namespace Helpers
+    {
+    /// <summary>A property descriptor of one member of a persistent class (DevExpress.Xpo.Helpers, as 014 uPanelGridRok names it).</summary>
+    public partial class XPPropertyDescriptor : XPPropertyDescriptorBase
     {
         public XPPropertyDescriptor(XPClassInfo classInfo, XPMemberInfo memberInfo) : base(classInfo, memberInfo.Name) { MemberInfo = memberInfo; }
         public XPMemberInfo MemberInfo { get; }
+    }
     }
 
     public partial class Session
@@ -31,6 +34,6 @@ namespace DevExpress.Xpo
 
         /// <summary>The property descriptors of the class's public members.</summary>
         public PropertyDescriptorCollection GetProperties(XPClassInfo classInfo)
-            => new PropertyDescriptorCollection(classInfo.Members.Where(m => m.IsPublic).Select(m => (PropertyDescriptor)new XPPropertyDescriptor(classInfo, m)).ToArray(), true);
+            => new PropertyDescriptorCollection(classInfo.Members.Where(m => m.IsPublic).Select(m => (PropertyDescriptor)new Helpers.XPPropertyDescriptor(classInfo, m)).ToArray(), true);
     }
 }

@@ -8,7 +8,7 @@ Imports DevExpress.Data.Filtering
 Imports ObneDor.Fw.Data
 Imports ObneDor.SelneRix.Data
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 	Partial Public Class ImportExcelVTZ
 		Inherits ImportExcel
 

@@ -3,7 +3,7 @@ Imports ObneDor.Fw.Win
 Imports ObneDor.Fw.Base
 Imports DevExpress.XtraScheduler
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class bSchedulerStoragePripadKalendar
 
     Inherits ObneDor.Fw.Win.bSchedulerStorage
