@@ -62,7 +62,7 @@ Public Class EditOoppPracovnyProstriedok
                               {nameOf(tOsoba.Priezvisko), nameOf(tOsoba.CeleMeno), nameOf(tOsoba.Zaradenie) & ".Funkcia"})
         End With
 
-        BindXpoTextEdit(BSpinEditPocet, nameOf(tOsoba.PocetOopp))
+        BindXpoTextEdit(BSpinEditPocet, nameOf(EditObjectOOPP.PocetOopp))
         BindXpoDateEdit(Me.BDateEditDatumPridelenia, nameOf(EditObjectOOPP.DatumPridelenia))
         BindXpoDateEdit(Me.BDateEditDatumNaroku, nameOf(EditObjectOOPP.DatumNaroku))
         ' The interval is bound through the selected equipment card, not through this assignment.
@@ -90,7 +90,7 @@ Public Class EditOoppPracovnyProstriedok
         If page Is Me.tabPrilohy Then
             Dim Panel As New uPanelGridFileEcoSun
             page.AddPanel(Panel, LayNew)
-            Panel.InitAsChildEdit(EditObject, NameOf(tOopp.Prilohy),, AplikaciaWin)
+            Panel.InitAsChildEdit(EditObject, NameOf(EditObjectOOPP.Prilohy),, AplikaciaWin)
         ElseIf page Is Me.tabVydaje Then
             Dim panelPol As New uPanelGridRokPol
             panelPol.RokProperty = "RokVI"

@@ -12,7 +12,7 @@ Imports ObneDor.Fw.Data
 <Aplikacia(eAplikaciaTyp.Pravo)>
 <NazovTabulky("Náhrada cestovného + náhrada za stratu času advokáta:", "")>
 <TypTabulky(TypTabulkyAttribute.Ciselnik.Nie)>
-Public Class tCestovnePravo
+Partial Public Class tCestovnePravo
     Inherits XpoEcoSun
 
     <NonPersistent>

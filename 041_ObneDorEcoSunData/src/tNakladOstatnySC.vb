@@ -9,7 +9,7 @@ Imports System.ComponentModel
 ''' one.
 ''' </summary>
 <Aplikacia(eAplikaciaTyp.EcoSun), NazovTabulky("Náklady ostatné služobnej cesty", "Náklady ostatné služobnej cesty"), TypTabulky(TypTabulkyAttribute.Ciselnik.Ano)>
-Public Class tNakladOstatnySC
+Partial Public Class tNakladOstatnySC
     Inherits XpoEcoSun
 
     <NonPersistent>

@@ -34,6 +34,10 @@ Public Class tPostaAktivita
     <DXDisplayName(GetType(tPostaAktivita), "EcoSunDataRes", "Komentar", "Komentár")>
     Public Property Komentar As String
 
+    ' r5c: deadline of the activity (the SelneRix activity window, 014 frmEditPostaAktivita, edits it).
+    <DXDisplayName(GetType(tPostaAktivita), "EcoSunDataRes", "TerminDokonceniaDo", "Termín dokončenia do")>
+    Public Property TerminDokonceniaDo As DateTime?
+
 
     ''' <summary>
     ''' The "Posta-Aktivita" association links this activity to its mail item and must match the

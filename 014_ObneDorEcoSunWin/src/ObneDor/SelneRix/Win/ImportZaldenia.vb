@@ -10,7 +10,7 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace Global.ObneDor.SelneRix.Win
+Namespace Global.ObneDor.EcoSun.Win
 Public Class ImportZaldenia
     Private oAplikaciaData As AplikaciaDataSelnerix
     Private AplikaciaWin As AplikaciaWin
