@@ -494,7 +494,7 @@ Partial Public Class ImportExcelVTZ
                     Next
 
                     ' ****** generovanie rozpracovaných prehliadok PHP
-                    PrehliadkaJedna(lZariadeniePHP, Nothing)
+                    DatoveFunkcieVtz.PrehliadkaJedna(lZariadeniePHP, Nothing)
 
                     ' Every inspection the first call created is closed as done on the last
                     ' inspection date. An empty date cell leaves this value at the default
@@ -502,7 +502,7 @@ Partial Public Class ImportExcelVTZ
                     PrepisVytvorenePrehliadkyPodlaDatumuPoslednejPrehliadky(lZariadeniePHP.Prehliadky, lDatumTlakovejSkusky, oAplikaciaData.AktualnyUzivatelFromUnit(lUowImport))
 
                     ' ****** defnitívne generovanie zoznamu prehliadok (tUloha)
-                    PrehliadkaJedna(lZariadeniePHP, Nothing)
+                    DatoveFunkcieVtz.PrehliadkaJedna(lZariadeniePHP, Nothing)
 
                     lOrganizacia.Save()
 
@@ -667,7 +667,7 @@ Partial Public Class ImportExcelVTZ
         If generovatPrehliadky Then
 
             ' ****** generovanie zoznamu revízií (uloh)
-            PrehliadkaJedna(zariadenieVTZ, Nothing)
+            DatoveFunkcieVtz.PrehliadkaJedna(zariadenieVTZ, Nothing)
 
         End If
 
@@ -757,7 +757,7 @@ Partial Public Class ImportExcelVTZ
             If generovatPrehliadky Then
 
                 ' ****** generovanie zoznamu revízií (uloh)
-                PrehliadkaJedna(zariadenieElektricke, Nothing)
+                DatoveFunkcieVtz.PrehliadkaJedna(zariadenieElektricke, Nothing)
 
             End If
 

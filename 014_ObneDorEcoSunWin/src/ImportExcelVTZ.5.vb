@@ -529,10 +529,10 @@ Partial Public Class ImportExcelVTZ
             lOsoba.Poznamka = RTFformatter.Rtf
 
             ' Each value, mail included, is cut to the length of tKomunikacneCislo.Cislo.
-            AddCislo(lOsoba, Uow, Left(lTelefon, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), NameOf(tKomunikacneCislo.Cislo), False)), eTypCisla.Telefón)
-            AddCislo(lOsoba, Uow, Left(lMobil, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), NameOf(tKomunikacneCislo.Cislo), False)), eTypCisla.Mobil)
-            AddCislo(lOsoba, Uow, Left(lFax, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), NameOf(tKomunikacneCislo.Cislo), False)), eTypCisla.Fax)
-            AddCislo(lOsoba, Uow, Left(lMail, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), NameOf(tKomunikacneCislo.Cislo), False)), eTypCisla.Mail)
+            DatoveFunkcieEcosun.AddCislo(lOsoba, Uow, Left(lTelefon, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), NameOf(tKomunikacneCislo.Cislo), False)), eTypCisla.Telefón)
+            DatoveFunkcieEcosun.AddCislo(lOsoba, Uow, Left(lMobil, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), NameOf(tKomunikacneCislo.Cislo), False)), eTypCisla.Mobil)
+            DatoveFunkcieEcosun.AddCislo(lOsoba, Uow, Left(lFax, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), NameOf(tKomunikacneCislo.Cislo), False)), eTypCisla.Fax)
+            DatoveFunkcieEcosun.AddCislo(lOsoba, Uow, Left(lMail, oAplikaciaData.GetMaxPropertySize(GetType(tKomunikacneCislo), NameOf(tKomunikacneCislo.Cislo), False)), eTypCisla.Mail)
 
             ' This is set even when the row has no training date.
             lOsoba.OsobaJeSkolena = True

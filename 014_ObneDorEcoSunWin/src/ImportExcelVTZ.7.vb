@@ -385,9 +385,9 @@ Inherits ImportExcel
                 prehliadka.TypReviznejSpravy = TypReviznejSpravy.ElektrickaPravidelna
                 prehliadka.CisloRevSpravy = String.Empty
                 prehliadka.StavZariadenia = zariadenie.Stav
-                prehliadka.PravaRead = zariadenie.PravaRead
-                prehliadka.PravaWrite = zariadenie.PravaWrite
-                prehliadka.PravaDelete = zariadenie.PravaDelete
+                prehliadka.iPravaRead = zariadenie.iPravaRead
+                prehliadka.iPravaWrite = zariadenie.iPravaWrite
+                prehliadka.iPravaDelete = zariadenie.iPravaDelete
                 prehliadka.Save()
             End If
             DatoveFunkcieVtz.PrehliadkaJedna(zariadenie, Nothing)

@@ -23,6 +23,11 @@ namespace Microsoft.Office.Interop.Excel
         public Application() { Workbooks = new Workbooks(this); }
 
         public string Version => "16.0";
+        public string OperatingSystem => Environment.OSVersion.ToString();
+        // The decimal separator Excel uses (the system's, as Excel's default "use system separators").
+        public string DecimalSeparator { get; set; } = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator;
+        // Workbooks open in Protected View: this instance opens none so.
+        public ProtectedViewWindows ProtectedViewWindows { get; } = new ProtectedViewWindows();
         public bool Visible { get; set; }
         public XlWindowState WindowState { get; set; } = XlWindowState.xlNormal;
         public string Caption => Active == null ? "Excel" : Active.Name + " - Excel";
@@ -134,4 +139,5 @@ namespace Microsoft.Office.Interop.Excel
 
         public IEnumerator GetEnumerator() => List.ToList().GetEnumerator();
     }
+    public class ProtectedViewWindows { public int Count => 0; }
 }

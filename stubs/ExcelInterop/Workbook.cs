@@ -1,6 +1,6 @@
 // Stand-in for Excel's Workbook, Worksheet and Range objects (Microsoft.Office.Interop.Excel): a workbook keeps its
-// sheets, data connections, pivot caches and pivot tables, and saves them to its file as XML (not a spreadsheet: no
-// cells are kept) from which Workbooks.Open reads them back.
+// sheets, data connections, pivot caches and pivot tables, and saves them to its file as XML (not a spreadsheet: cell
+// values stay in memory only) from which Workbooks.Open reads them back.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -120,6 +120,9 @@ namespace Microsoft.Office.Interop.Excel
     {
         string Name { get; set; }
         Range Cells { get; }
+        // The cell at an A1 address ("B7"), and the block from A1 to the last cell that holds a value.
+        Range this[object Cell1] { get; }
+        Range UsedRange { get; }
         // Without an index the sheet's PivotTables collection, else one pivot table by position or name.
         object PivotTables(object Index = null);
     }
@@ -154,13 +157,48 @@ namespace Microsoft.Office.Interop.Excel
 
         public Range Cells => new Range(this, 1, 1);
 
+        // The values written to the sheet's cells, by row and column.
+        internal readonly Dictionary<(int, int), object> Values = new Dictionary<(int, int), object>();
+
+        [IndexerName("_Default")]
+        public Range this[object Cell1]
+        {
+            get
+            {
+                var m = Regex.Match(Convert.ToString(Cell1) ?? "", @"^\$?([A-Za-z]{1,3})\$?(\d+)$");
+                if (!m.Success) throw new COMException("Exception from HRESULT: 0x800A03EC");
+                int c = 0;
+                foreach (char ch in m.Groups[1].Value.ToUpperInvariant()) c = c * 26 + (ch - 'A' + 1);
+                return new Range(this, int.Parse(m.Groups[2].Value), c);
+            }
+        }
+
+        public Range UsedRange
+        {
+            get
+            {
+                var used = Values.Where(v => v.Value != null).Select(v => v.Key).ToList();
+                return new Range(this, 1, 1, used.Count == 0 ? 1 : used.Max(k => k.Item1), used.Count == 0 ? 1 : used.Max(k => k.Item2));
+            }
+        }
+
         public object PivotTables(object Index = null) => Index == null ? (object)Tables : Tables[Index];
     }
 
-    // A cell of a worksheet (from Cells, the whole sheet from its first cell); it holds no value.
+    // A cell of a worksheet (from Cells, the whole sheet from its first cell), or a block of cells (UsedRange);
+    // Value reads and writes the sheet's value of its first cell.
     public class Range
     {
-        internal Range(WorksheetClass sheet, int row, int column) { Sheet = sheet; Row = row; Column = column; }
+        internal Range(WorksheetClass sheet, int row, int column) : this(sheet, row, column, row, column) { }
+        internal Range(WorksheetClass sheet, int row, int column, int lastRow, int lastColumn) { Sheet = sheet; Row = row; Column = column; LastRow = lastRow; LastColumn = lastColumn; }
+        readonly int LastRow, LastColumn;
+        public object Value
+        {
+            get => Sheet.Values.TryGetValue((Row, Column), out var v) ? v : null;
+            set => Sheet.Values[(Row, Column)] = value;
+        }
+        // The rows of the block (Count: how many).
+        public RangeRows Rows => new RangeRows(LastRow - Row + 1);
 
         internal WorksheetClass Sheet { get; }
         public Worksheet Worksheet => Sheet;
@@ -179,4 +217,5 @@ namespace Microsoft.Office.Interop.Excel
             }
         }
     }
+    public class RangeRows { internal RangeRows(int count) { Count = count; } public int Count { get; } }
 }
