@@ -209,6 +209,8 @@ Public Enum TypExcelImportu
     ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
     ' Typization of trainings (ImportXLSObjectCRM offers it, ImportExcel.7 ImportXlsTypizaciaSkoleni imports it).
     TypizaciaSkoleni = 420
+    ' r5c: import of unclassified UTZ equipment (ImportExcelVTZ, 014)
+    NezaradeneUTZ = 410
 End Enum
 
 #End Region
@@ -380,6 +382,8 @@ Public Enum eCharakterCeny
     <DescriptionEN("Retail")> Maloobchodná = 10
     <DescriptionEN("Combined")> Kombinovaná = 15
     <DescriptionEN("Do not use")> Nepoužívať = 20
+    ' r5c: TBGDocuxWatcher (014) names
+    BezDph = 30
 End Enum
 
 #End Region

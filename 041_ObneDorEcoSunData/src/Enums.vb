@@ -38,6 +38,12 @@ Public Enum EnumTypCiselnika
     <System.ComponentModel.Description("Slaboprúdové zariadenie")> Slaboprúdové_zariadenie = 60
     <System.ComponentModel.Description("Technologické zariadenie")> Technologické_zariadenie = 70
     <System.ComponentModel.Description("VN rozvádzač alebo trafostanica")> VN_rozvádzač_alebo_trafostanica = 80
+    ' r5c: names ImportExcelVTZ (014) gives the electrical catalogue kinds
+    ElektrickeZariadenia = 90
+    Bleskozvody = 100
+    ElektrickyRozvadzac = 110
+    RozvadzaceNN = 120
+    DefiniciePrehliadokElektrickeVTZ = 130
 End Enum
 
 Public Enum EnumPracovneMedium
@@ -221,6 +227,8 @@ Public Enum EnumDruhVTZ
     <System.ComponentModel.Description("Kalibrácia")> Kalibrácia = 80
     ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Všetky")> VSETKY = 100
+    ' r5c: ImportExcelVTZ (014) names
+    A_OSTATNE = 90
 End Enum
 
 ''' <summary>
@@ -236,6 +244,8 @@ Public Enum EnumDruhUTZ
     <System.ComponentModel.Description("Kontajnery")> Kontajnery = 60 'KONT - Kontajnery
     ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
     <System.ComponentModel.Description("Rozvádzače")> Rozvadzace = 80
+    ' r5c: ImportExcelVTZ (014) names
+    NezaradeneUTZ = 70
 End Enum
 
 Public Enum EnumDruhZemnehoPlynu
@@ -434,6 +444,8 @@ Public Enum EnumGenerujPodla
     <ComponentModel.Description("Dátumu výroby")> výroby = 20
     ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
     <ComponentModel.Description("Dátumu tlakovej skúšky")> TlakovaSkusky = 40
+    ' r5c: ImportExcelVTZ (014) generates by the equipment type
+    TypuVTZ = 30
 End Enum
 
 Public Interface IStromKategorii

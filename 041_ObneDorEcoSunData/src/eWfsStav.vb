@@ -14,4 +14,9 @@ Public Enum eWfsStav
     Neuspech = Zamietnuté
     ' Set up, approval not started (GridWfsPrijate lists the verified ones in this state).
     Nastaveny = Nezahájené
+    ' r5c: names GridWfsPrebiehajuce and TBGScanWatcher (014) use
+    Nespusteny = Nezahájené
+    Zablokovany = Pozdržané
+    Uzatvoreny = Ukončené
+    Anulovany = 5
 End Enum

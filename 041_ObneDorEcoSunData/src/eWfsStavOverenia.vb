@@ -16,4 +16,7 @@ Public Enum eWfsStavOverenia
     Zamietnuty = Zamietnuté
     ' Not verified yet (WfsHelper: a new supplier organisation's workflow).
     Neoverena = Nezahájené
+    ' r5c: names GridWfsPrebiehajuce and TBGScanWatcher (014) use
+    Neoverovany = Nezahájené
+    PripravenyNaDalsieSpracovanie = 4
 End Enum

@@ -53,6 +53,10 @@ Public Class tSablonaMail
         <ComponentModel.Browsable(False)> Sklad = 24
         <ComponentModel.Browsable(False)> MzdSam = 25
         <ComponentModel.Browsable(False)> Zalohova = 26
+        ' r5c: names GenerovanieMailSablonaWin (014) uses for the members above
+        Organizacia = Organizacie
+        JednostrannyZapocet = JednostranneZapocty
+        OboustrannyZapocet = VzajomneZapocty
     End Enum
 
     ''' <summary>
