@@ -147,7 +147,7 @@ Partial Class CrmCentrumZaldera
         Me.UPanelGridUlohy.FilteringUIContext = Nothing
         Me.UPanelGridUlohy.FormatColumnsDict = Nothing
         Me.UPanelGridUlohy.GridID = Nothing
-        Me.UPanelGridUlohy.GridStatusBar = ObneDor.Fw.Data.SettingGridStatusBar.automaticky
+        Me.UPanelGridUlohy.GridStatusBar = ObneDor.Fw.Win.Moznosti.Predvolene
         Me.UPanelGridUlohy.IsLinqDatasource = False
         Me.UPanelGridUlohy.jePrezeraciMod = False
         Me.UPanelGridUlohy.KontrolovatChybneSumare = False

@@ -47,8 +47,8 @@ Public Class CrmCentrumZaldera
         Me.UPanelGridUlohy.RefreshGrid()
         ' Tab panels are added only in PageInit, so this check skips a tab whose panel does not
         ' exist yet.
-        If Me.BXtraTabControl1.TabPages(0).Panel IsNot Nothing Then DirectCast(Me.BXtraTabControl1.TabPages(0).Panel, uPanelGrid).RefreshGrid()
-        If CType(Me.BXtraTabControl1.TabPages(1).Panel, uPanelGrid) IsNot Nothing Then CType(Me.BXtraTabControl1.TabPages(1).Panel, uPanelGrid).RefreshGrid()
+        If CType(Me.BXtraTabControl1.TabPages(0), Fw.Win.bXtraTabPage).Panel IsNot Nothing Then DirectCast(CType(Me.BXtraTabControl1.TabPages(0), Fw.Win.bXtraTabPage).Panel, uPanelGrid).RefreshGrid()
+        If CType(CType(Me.BXtraTabControl1.TabPages(1), Fw.Win.bXtraTabPage).Panel, uPanelGrid) IsNot Nothing Then CType(CType(Me.BXtraTabControl1.TabPages(1), Fw.Win.bXtraTabPage).Panel, uPanelGrid).RefreshGrid()
         Me.UPanelGridKalendar.RefreshKalendarData()
     End Sub
 

@@ -93,11 +93,11 @@ Public Class EditParametreDokladStlpce
             suc = CType(uow.FindObject(GetType(EcoSun.Data.tParDokladStlpce), DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?", NameOf(EcoSun.Data.tParDokladStlpce.TypPohybu)), typPohybu)), EcoSun.Data.tParDokladStlpce)
             Dim ltabulka As String = String.Empty
             Select Case typPohybu
-                Case Data.eTpoh.Prijem_Vydaj_Pohyb
+                Case Data.eTpoh.VE
                     ' The full type name is the key. It must equal tZoznamStlpcov.Tabulka, or no
                     ' list is found.
                     ltabulka = GetType(EcoSun.Data.tDokladVE).ToString
-                Case Data.eTpoh.Prijem_Pohyb
+                Case Data.eTpoh.PE
                     ltabulka = GetType(EcoSun.Data.tDokladPE).ToString
             End Select
 
@@ -106,12 +106,12 @@ Public Class EditParametreDokladStlpce
             If String.IsNullOrEmpty(ltabulka) = False Then
                 ' The property names come from tDokladPP, but the same path is used for both
                 ' tables. The category number here must match the eKategoriaDokladu value passed.
-                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria1) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.Stlpec1Nazov, suc.Stlpec1Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat1)
-                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria2) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.stlpec2Nazov, suc.stlpec2Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat2)
-                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria3) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.stlpec3Nazov, suc.stlpec3Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat3)
-                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria4) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.stlpec4Nazov, suc.stlpec4Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat4)
-                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria5) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.stlpec5Nazov, suc.stlpec5Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat5)
-                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDokladPP.Kategoria6) & "." & NameOf(Data.tPDKategoriaDokladov.Kod), suc.stlpec6Nazov, suc.stlpec6Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat6)
+                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDoklad.Kategoria1) & "." & NameOf(Data.tKategoriaDokladu.Nazov), suc.Stlpec1Nazov, suc.Stlpec1Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat1)
+                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDoklad.Kategoria2) & "." & NameOf(Data.tKategoriaDokladu.Nazov), suc.stlpec2Nazov, suc.stlpec2Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat2)
+                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDoklad.Kategoria3) & "." & NameOf(Data.tKategoriaDokladu.Nazov), suc.stlpec3Nazov, suc.stlpec3Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat3)
+                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDoklad.Kategoria4) & "." & NameOf(Data.tKategoriaDokladu.Nazov), suc.stlpec4Nazov, suc.stlpec4Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat4)
+                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDoklad.Kategoria5) & "." & NameOf(Data.tKategoriaDokladu.Nazov), suc.stlpec5Nazov, suc.stlpec5Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat5)
+                DoplnStlpecNazov(oAplikaciaWin.AplikaciaData, ltabulka, NameOf(Data.tDoklad.Kategoria6) & "." & NameOf(Data.tKategoriaDokladu.Nazov), suc.stlpec6Nazov, suc.stlpec6Zapnuty, EcoSun.Data.eKategoriaDokladu.Kat6)
                 ' DoplnStlpecNazov never commits, so all six changes are saved here in one commit
                 ' on UowStlpce.
                 oAplikaciaWin.AplikaciaData.UowStlpce.CommitChanges()

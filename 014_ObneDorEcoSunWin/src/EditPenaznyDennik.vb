@@ -47,12 +47,12 @@ Partial Public Class EditPenaznyDennik
             ' F7 cycles ZakladZDaneho, SumaSDPH, Oslobodeny, then back; any other mode restarts at
             ' ZakladZDaneho.
             Select Case EditObjectPol.SposobVypoctuDPH
-                Case eJuSposobVypoctuDPH.ZakladZDaneho
-                    EditObjectPol.SposobVypoctuDPH = eJuSposobVypoctuDPH.SumaSDPH
-                Case eJuSposobVypoctuDPH.SumaSDPH
+                Case eJuSposobVypoctuDPH.Standardny
+                    EditObjectPol.SposobVypoctuDPH = eJuSposobVypoctuDPH.DopocitatZaklad
+                Case eJuSposobVypoctuDPH.DopocitatZaklad
                     EditObjectPol.SposobVypoctuDPH = eJuSposobVypoctuDPH.Oslobodeny
                 Case Else
-                    EditObjectPol.SposobVypoctuDPH = eJuSposobVypoctuDPH.ZakladZDaneho
+                    EditObjectPol.SposobVypoctuDPH = eJuSposobVypoctuDPH.Standardny
             End Select
         End If
     End Sub

@@ -292,7 +292,7 @@ Partial Public Class EditProjekt
 
                             ' Sent synchronously, with the merged RTF template as the HTML body
                             ' and the file from UrobSosSubor attached.
-                            MailyEcoSun.Posli(aMailPri, String.Empty, String.Empty, aSubject, aBody, eMailyFormatTela.HTML, eMailySposobOdoslania.Synchro, aFileInfo)
+                            MailyEcoSun.Posli(aMailPri, String.Empty, String.Empty, aSubject, aBody, eMailyFormatTela.HTML, eMailySposobOdoslania.Synchro, {aFileInfo})
                         End If
                     End If
 

@@ -73,7 +73,7 @@ Partial Public Class EditProjekt
 
             If posliMailNovaSablona Then
                 For Each Uloha As tUloha In ulohyMail
-                    EditSchvalovanie.PosliMailPriSchvalovani(EditUnitOfWork, Uloha)
+                    EditSchvalovanie.PosliMailPriSchvalovani(EditUnitOfWork, Uloha, False)
                 Next
                 ' Reset so the approval mails are not sent again on a later save from the same
                 ' form.
@@ -132,11 +132,11 @@ Partial Public Class EditProjekt
     End Sub
 
     Private Sub BSimpleButton1_Click(sender As Object, e As EventArgs) Handles BSimpleButtonExtFA.Click
-        dajExterDoklady(DruhDokladuCrm.Externy)
+        dajExterDoklady(DruhDokladuCrm.FA)
     End Sub
 
     Private Sub BSimpleButton2_Click(sender As Object, e As EventArgs) Handles BSimpleButtonExtObj.Click
-        dajExterDoklady(DruhDokladuCrm.InterObjednavka)
+        dajExterDoklady(DruhDokladuCrm.obj)
     End Sub
 
     Private Sub dajExterDoklady(lDruhDokladuCrm As DruhDokladuCrm)
@@ -148,7 +148,7 @@ Partial Public Class EditProjekt
         If EditMod = EditMod.EditNew Or NovyCopy Then ' EditNew
             p = New EditDetailParametre()
             p.EditMod = EditMod.EditNew
-            If lDruhDokladuCrm = DruhDokladuCrm.Externy Then
+            If lDruhDokladuCrm = DruhDokladuCrm.FA Then
                 p.EditObjectType = GetType(tDokladyCrmExt)
             Else
                 p.EditObjectType = GetType(tDokladyCrmObj)
@@ -186,7 +186,7 @@ Partial Public Class EditProjekt
             par.Criteria = CriteriaOperator.Parse(String.Format("{0} = ?", "Pripad"), prip.Oid)
             par.PomocnyObjekt = prip
             Dim gl As GridDokladyCrm = Nothing
-            If lDruhDokladuCrm = DruhDokladuCrm.Externy Then
+            If lDruhDokladuCrm = DruhDokladuCrm.FA Then
                 gl = New GridDokladyCrmExterne(AplikaciaWin, par)
             Else
                 gl = New GridDokladyCrmObjednavky(AplikaciaWin, par)

@@ -53,7 +53,7 @@ Partial Class EditUloha
     EditUlohaBase.PridajObrazokDoAktivity(BGridLookUpAktivita)
 
     BindImageComboBoxEditEnum(ImageComboBoxEditPriorita, GetType(EnumPriorita), "Priorita", False)
-    uPanelGrid.SetImageComboPicturesInColumnEnum(GetType(EnumPriorita), ImageComboBoxEditPriorita, {"prior0", "prior1", "prior2"})
+    uPanelGrid.SetImageComboPicturesInColumnEnum(GetType(EnumPriorita), ImageComboBoxEditPriorita, {"prior0", "prior1", "prior2"}, Nothing)
     AddHandler ImageComboBoxEditPriorita.EditValueChanged, AddressOf ImageComboBoxEditPriorita_SelectedIndexChanged
     ' The case type enum depends on the edition. Pravnik and Welnedor use eTypSpisu and every
     ' other edition uses eTypPripadu.

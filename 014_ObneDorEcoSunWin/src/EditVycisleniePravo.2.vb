@@ -45,7 +45,7 @@ Partial Public Class EditVycisleniePravo
     Private Sub GridView_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ' This is wired to MouseUp. InRowCell is tested first, so Column is set when FieldName is
         ' read.
-        Dim info As GridHitInfo = CType(sender, GridView).CalcHitInfo(New Drawing.Point(e.X, e.Y)) 'kde som klikol
+        Dim info As GridHitInfo = CType(sender, GridView).CalcHitInfo(New Global.System.Drawing.Point(e.X, e.Y)) 'kde som klikol
         If info.InRowCell = True AndAlso info.Column.FieldName = "Nepocitat" Then
             OdfajkatNepocitat(sender)
         End If
@@ -209,7 +209,7 @@ Partial Public Class EditVycisleniePravo
                         CoRiesim = 31
                     Case Data.eTypVycisleniaSpisu.Vidicne
                         CoRiesim = 32
-                    Case Data.eTypVycisleniaSpisu.Pausal
+                    Case Data.eTypVycisleniaSpisu.Paušalny
                         CoRiesim = 33
                 End Select
             End If
@@ -344,7 +344,7 @@ Partial Public Class EditVycisleniePravo
     Private Sub BSimpleButton1_Click(sender As Object, e As EventArgs) Handles BSimpleButton1.Click
         ' Changes are committed before the grid is printed.
         Me.EditUnitOfWork.CommitChanges()
-        Fw.Win.uPanelGrid.TlacGridu(Me.AplikaciaWin, Me.GridPanel, Me, PrintReportsEdit)
+        Fw.Win.uPanelGrid.TlacGridu(Me.AplikaciaWin, Me.GridPanel, Me, PrintReportsEdit, Nothing)
     End Sub
 
     Private Sub ZapisKtorStupne()

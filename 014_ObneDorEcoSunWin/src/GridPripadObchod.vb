@@ -39,7 +39,7 @@ Public Class GridPripadObchod
     Private Sub NastartujKategorie()
         If AplikaciaData.Nastavenia.Global.PouzivatKategorieStromPripadObchod Then
             UPanelGridProjekt.ObjektKategorieHelper = New ObjektKategorie(UPanelGridProjekt, Me, LayoutControlItem7, BLayoutControl1, "1")
-            UPanelGridProjekt.ObjektKategorieHelper.NajdiKategoriaStrom()
+            CType(UPanelGridProjekt.ObjektKategorieHelper, ObjektKategorie).NajdiKategoriaStrom()
         End If
 
     End Sub
@@ -280,8 +280,8 @@ Public Class GridPripadObchod
     Private Sub GridProjektNew_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Dim data = AplikaciaData.SpolocneAppData
         If data.Pravnik Or data.Welnedor Then
-            tabPodPripady.Text = AplikaciaData.DajTextPravnik(tabPodPripady.Text, MLString.ml_string(2225, "Pod.Spisy"))
-            Text = AplikaciaData.DajTextPravnik(Text, Konstanty.STR_Spisy)
+            tabPodPripady.Text = CType(AplikaciaData, AplikaciaDataEcoSun).DajTextPravnik(tabPodPripady.Text, MLString.ml_string(2225, "Pod.Spisy"))
+            Text = CType(AplikaciaData, AplikaciaDataEcoSun).DajTextPravnik(Text, EcoSun.Data.Konstanty.STR_Spisy)
 
         End If
     End Sub
@@ -295,9 +295,9 @@ Public Class GridPripadObchod
         Dim data = AplikaciaData.SpolocneAppData
 
         ' These three tabs follow the user's rights for their CRM modules.
-        tabVykazPrac.Visibility = AplikaciaData.DajViditelnost(NameOf(Prava.CrmModulyVykazyPrac))
-        tabSuvisiaceZariadenia.Visibility = AplikaciaData.DajViditelnost(NameOf(Prava.CrmModulyZariadenia))
-        tabUlohy.Visibility = AplikaciaData.DajViditelnost(NameOf(Prava.CrmModulyUlohy))
+        tabVykazPrac.Visibility = AplikaciaData.DajViditelnost(NameOf(tNastaveniaEcoSunGlobal.CrmModulyVykazyPrac))
+        tabSuvisiaceZariadenia.Visibility = AplikaciaData.DajViditelnost(NameOf(tNastaveniaEcoSunGlobal.CrmModulyZariadenia))
+        tabUlohy.Visibility = AplikaciaData.DajViditelnost(NameOf(tNastaveniaEcoSunGlobal.CrmModulyUlohy))
 
         ' The diary tab is shown only for Welnedor.
         tabDennik.Visibility = data.Welnedor

@@ -23,7 +23,7 @@ Public Class GridPripadProjekt
 
         ' This is the default title when AldeRix is set. Load replaces it with the carrier type
         ' name when a specific PomParam is passed.
-        If AplikaciaData.SpolocneAppData.AldeRix Then Me.Text = Konstanty.STR_Nosice
+        If AplikaciaData.SpolocneAppData.AldeRix Then Me.Text = EcoSun.Data.Konstanty.STR_Nosice
 
         ' When categories are switched off in the global settings, this returns at once and
         ' ObjektKategorieHelper stays Nothing.
@@ -332,7 +332,7 @@ Public Class GridPripadProjekt
             ' name set in Load.
             tabPodPripady.Text = CType(AplikaciaData, AplikaciaDataEcoSun).DajTextPravnik(tabPodPripady.Text, MLString.ml_string(2225, "Pod.Spisy"))
 
-            Me.Text = CType(AplikaciaData, AplikaciaDataEcoSun).DajTextPravnik(Me.Text, Konstanty.STR_Spisy)
+            Me.Text = CType(AplikaciaData, AplikaciaDataEcoSun).DajTextPravnik(Me.Text, EcoSun.Data.Konstanty.STR_Spisy)
         End If
         If AplikaciaData.SpolocneAppData.AldeRix Then
             tabDennik.Text = "Aktivity"

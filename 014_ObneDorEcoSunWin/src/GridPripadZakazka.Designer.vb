@@ -338,7 +338,7 @@ Partial Class GridPripadZakazka
         Me.UPanelGridProjekt.filteringUIContext = Nothing
         Me.UPanelGridProjekt.FormatColumnsDict = Nothing
         Me.UPanelGridProjekt.GridID = Nothing
-        Me.UPanelGridProjekt.GridStatusBar = Fw.Win.ToolBarGridu.Standard
+        Me.UPanelGridProjekt.GridStatusBar = Fw.Win.Moznosti.Predvolene
         Me.UPanelGridProjekt.IsLinqDatasource = False
         Me.UPanelGridProjekt.jePrezeraciMod = False
         Me.UPanelGridProjekt.KontrolovatChybneSumare = False

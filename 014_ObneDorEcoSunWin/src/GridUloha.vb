@@ -57,7 +57,7 @@ Public Class GridUloha
         End If
 
         If Me.AplikaciaData.SpolocneAppData.Pravnik Or Me.AplikaciaData.SpolocneAppData.Welnedor Then
-            LayoutControlGroup7.Text = Me.AplikaciaData.DajTextPravnik(LayoutControlGroup7.Text, MLString.ml_string(2245, "História spisu"))
+            LayoutControlGroup7.Text = CType(Me.AplikaciaData, AplikaciaDataEcoSun).DajTextPravnik(LayoutControlGroup7.Text, MLString.ml_string(2245, "História spisu"))
         End If
 
     End Sub

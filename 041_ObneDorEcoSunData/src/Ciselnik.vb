@@ -255,6 +255,9 @@ Public Class tSuvisiacaOrganizacia
       Protistrana = 2
       <DescriptionEN("Other")>
       Ostatné = 3
+      ' Named by 014's uPanelGridProjekt.3 (r5d).
+      <DescriptionEN("Project")>
+      Projekt = 10
    End Enum
 #End Region
 

@@ -479,6 +479,8 @@ Public Enum eCharakterPolozkyDph
     [Dph68D] = 60
     [PDF] = 70
     [JCD] = 80
+    ' Named by 014's uPanelGridDPH (r5d).
+    <Description("Zľava")> ZlavaDrop = 90
 End Enum
 
 #End Region

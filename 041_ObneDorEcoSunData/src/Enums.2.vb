@@ -32,6 +32,9 @@ Public Enum eJUagenda
     <Description("Iný príjem/iný výdaj")> InyPrijem_InyVydaj = 3
     <Description("Priebežná položka")> PriebeznaPolozka = 4
     <Description("Sociálny fond ")> SocialnyFond = 5
+    ' Agendas 014's EditPenaznyDennik (both halves) names (r5d).
+    <Description("BS")> BS = 20
+    <Description("Dilidilektor")> Dilidilektor = 21
 End Enum
 ''' <summary> 2. časť agendy účtovníctva - jednoduché účtovníctvo Pokladne, Banky, Priebežnej položky, Ostatné (vrátane miezd), Sociálny fond - účtovné pohyby </summary>
 Public Enum eJUpohyb

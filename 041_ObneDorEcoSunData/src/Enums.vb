@@ -164,6 +164,10 @@ Public Enum EnumStavSchvalovania
     <ObneDor.Fw.Data.DescriptionEN("Rejected")> Odmietnuté = 7
     <ObneDor.Fw.Data.DescriptionEN("Pending")> Nevybavené = 8
     <ObneDor.Fw.Data.DescriptionEN("Cancelled")> Zrušené = 9
+    ' States 014's EditUloha.5/.8 name (r5d).
+    <ObneDor.Fw.Data.DescriptionEN("Approval failed")> NeuspesneSchvalovanie = 20
+    <ObneDor.Fw.Data.DescriptionEN("Not needed")> Nepotrebne = 21
+    <ObneDor.Fw.Data.DescriptionEN("To be forwarded")> Na_preposlanie = 22
 End Enum
 
 

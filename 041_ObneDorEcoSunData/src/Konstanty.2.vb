@@ -459,6 +459,8 @@ Public Enum eTypLicencieFENREVEL
     Standard = 1
     Premium = 2
     Individuálna
+    ' Set by 014's ZaciatokEcoSun.NastavLicenciePodlaAplikacii for a hosted firm (r5d).
+    LightHosted = 10
 End Enum
 
 Public Enum eTypLicencieMELVAVEL
@@ -473,6 +475,8 @@ Public Enum eTypLicenciePU
     Standard = 1
     Premium = 2
     Individuálna
+    ' Set by 014's ZaciatokEcoSun.NastavLicenciePodlaAplikacii for a hosted firm (r5d).
+    LightHosted = 10
 End Enum
 
 Public Enum eTypLicencieVTZ
@@ -501,6 +505,10 @@ Public Enum eTypLicenciePam
     Standard = 1
     Premium = 2
     Individuálna
+    ' Set by 014's ZaciatokEcoSun.NastavLicenciePodlaAplikacii for a hosted firm; M and N read by parLicPAM (r5d).
+    LightHosted = 10
+    M = 11
+    N = 12
 End Enum
 
 Public Enum eTypLicencieJU
@@ -508,6 +516,8 @@ Public Enum eTypLicencieJU
     Standard = 1
     Premium = 2
     Individuálna
+    ' Set by 014's ZaciatokEcoSun.NastavLicenciePodlaAplikacii for a hosted firm (r5d).
+    LightHosted = 10
 End Enum
 
 Public Enum eTypLicencieEsw
@@ -537,6 +547,8 @@ Public Enum eTypLicencieSHOP
     Standard = 1
     Premium = 2
     Individuálna
+    ' Set by 014's ZaciatokEcoSun.NastavLicenciePodlaAplikacii for a hosted firm (r5d).
+    LightHosted = 10
 End Enum
 
 Public Enum eTypLicencieESC
@@ -590,6 +602,22 @@ Public Enum eTypPripadu
     Ponuka = 6
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Servis - školenie")> <ObneDor.Fw.Data.DescriptionEn("Service - training")>
     ServisSkoleni = 7
+    ' Kinds of other versions' cases that 014's windows name (r5d): CrmCentrumZaldera (employees' tasks), EditProjekt.4 (legal files,
+    ' Garmedex meetings and business trips), EditUloha.5/.7, EditUlohaN.5; not offered in pickers.
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Zamestnanec")> <ObneDor.Fw.Data.DescriptionEn("Employee")>
+    Zamestnanec = 20
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Spis")> <ObneDor.Fw.Data.DescriptionEn("File")>
+    Spis = 21
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Rokovanie")> <ObneDor.Fw.Data.DescriptionEn("Meeting")>
+    Rokovanie = 22
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Služobná cesta")> <ObneDor.Fw.Data.DescriptionEn("Business trip")>
+    SluzobnaCesta = 23
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Likvidácia")> <ObneDor.Fw.Data.DescriptionEn("Claim settlement")>
+    Likvidacia = 24
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Údržba")> <ObneDor.Fw.Data.DescriptionEn("Maintenance")>
+    Udrzba = 25
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Vedľajšie náklady")> <ObneDor.Fw.Data.DescriptionEn("Incidental costs")>
+    VedlajsieNaklady = 26
 End Enum
 
 
@@ -643,6 +671,9 @@ Public Enum eTypPristupuZodpovedny
     Zodpovedný = 2
     <ObneDor.Fw.Data.DescriptionEn("Other responsible person")>
     ĎalšíZodpovedný = 3
+    ' Named by 014's EditUlohaN.6 (r5d): the case is hidden from the responsible person.
+    <ObneDor.Fw.Data.DescriptionEn("Invisible")>
+    Neviditelny = 20
 End Enum
 
 Public Enum eSuvisiaceKartyDoklady
@@ -904,6 +935,13 @@ Public Enum eTypVycisleniaSpisu
     Hodinovy = 1
     <ObneDor.Fw.Data.DescriptionEn("Flat-rate")>
     Paušalny = 2
+    ' Kinds 014's EditHVydPravPravo and EditVycisleniePravo.2 name (r5d).
+    <ObneDor.Fw.Data.DescriptionEn("Professional fee")>
+    ProfesijnyPoplatok = 3
+    <ObneDor.Fw.Data.DescriptionEn("Project")>
+    Projekt = 4
+    <ObneDor.Fw.Data.DescriptionEn("Out-of-town")>
+    Vidicne = 5
 End Enum
 
 Public Enum eTypAktivaciaOdpoved

@@ -21,6 +21,8 @@ Public Enum eJuSposobVypoctuDPH
     <Description("Štandardný")> Standardny = 0
     <Description("Dopočítať základ")> DopocitatZaklad = 1
     <Description("Manuálny - neprepočítať")> Nepocitat = 4
+    ' Named by 014's EditPenaznyDennik (F7 cycle) (r5d).
+    <Description("Oslobodené")> Oslobodeny = 5
 End Enum
 
 ''' <summary>
@@ -40,4 +42,6 @@ End Enum
 Public Enum eJuVypocetRozuctovaniaUhrad
     <Description("Pôvodný výpočet")> Povodny = 0
     <Description("Výpočet s evidenciou preplatku")> Novy = 1
+    ' Named by 014's uPanelGridSaldo.5 (r5d).
+    <Description("Výpočet ku koncu dňa")> EndOfDay = 2
 End Enum

@@ -7,4 +7,6 @@ Public Enum eVtzTypLicApp
 	Sieťová_verzia_pre_max_5_organizácií
 	Sieťová_verzia_pre_max_30_organizácií
 	Sieťová_verzia_pre_neobmedzený_počet_organizácií
+	' Named by 014's VTZWizardForm (r5d).
+	DohladOprava = 5
 End Enum

@@ -1855,6 +1855,9 @@ Public Class tParagon
 		FiskalPro = 10
 		' Read by 021's analytics (receipts of this origin left out); no receipt here has it: the value matches none.
 		eNeuhrdzujPoloz = -1
+		' Named by 014's uPanelGridSaldo.4 (r5d).
+		<Description("Účtovníctvo")>
+		Uctovnictvo = 20
 	End Enum
 
 	Public Enum eTypHlavicky As Integer
@@ -1864,6 +1867,9 @@ Public Class tParagon
 		Normalna = 1
 		<Description("Úhrada faktúry")>
 		UhradaFaktury = 2
+		' Named by 014's uPanelGridSaldo.4 (r5d).
+		<Description("Paragón v pokladni")>
+		ParagonPokladna = 20
 	End Enum
 
 #End Region 'Enumy

@@ -23,6 +23,17 @@ Public Class tPlatidlaVociUhradam
         PredajOasis
         <ComponentModel.Description("SaldoPol")>
         SaldoPol
+        ' Pairing kinds 014's uPanelGridSaldo.4 (check of payments against settlements) writes (r5d).
+        <ComponentModel.Description("Paragón - úhrada cez faktúru PU")>
+        Paragon_Uhrada_cia_Faktura_PU = 6
+        <ComponentModel.Description("Paragón - pohľadávka ZK")>
+        Paragon_Pohladavka_ZK = 7
+        <ComponentModel.Description("Paragón - úhrada cez faktúru UC")>
+        Paragon_Uhrada_cia_Faktura_UC = 8
+        <ComponentModel.Description("Faktúra - pohľadávka")>
+        Faktura_Pohladavka = 9
+        <ComponentModel.Description("Úhrada hotovostná - faktúra - paragón")>
+        Uhrada_Hotovostna_Faktura_Paragon = 10
     End Enum
 
     ''' <summary>
