@@ -113,7 +113,7 @@ Public Class ZaciatokEcoSun
         Dim Ok As Boolean
         If Rslt = Windows.Forms.DialogResult.OK Then
             Org.EditMod = True
-            Ok = Uow.Validacia()
+            Ok = Uow.Validacia(eUowValidacia.Všetko)
         End If
 
         If Ok Then

@@ -169,7 +169,7 @@ Partial Public Class EditTypDokladu
             ' as Nothing, the next access calls again.
             If _oTlacakObjektFenrevel Is Nothing Then
                 Dim pv As New MostikParams
-                MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(AplikaciaWin, Decl.SpolVolanie.eSpolVolanieFenrevel.ESWTlac, pv)
+                MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(AplikaciaWin, 14, pv)
                 _oTlacakObjektFenrevel = CType(pv.VolaciObjekt, TlacakObjekt)
             End If
             Return _oTlacakObjektFenrevel

@@ -42,12 +42,12 @@ Public Class uPanelGridCislo
 		Dim tc As Data.tKomunikacneCislo
 		Dim typId As Integer
 
-		tc = CType(_gridView.GetRow(e.RowHandle), Data.tKomunikacneCislo)
+		tc = CType(GridView.GetRow(e.RowHandle), Data.tKomunikacneCislo)
 
 		' Rows with no number type, or an empty one, keep the column's default editor.
 		If Not IsNothing(tc) Then
 			If Not IsNothing(tc.TypCisla) Then
-				If tc.TypCisla.IsNotEmpty Then
+				If tc.TypCisla.Typ.IsNotEmpty Then
 					If tc.TypCisla.Typ.Equals("HTTP") Then
 						e.RepositoryItem = _repositoryHyperlinkEdit
 						e.RepositoryItem.Tag = "http"

@@ -293,7 +293,7 @@ Public Class uPanelGridPracovnyProstriedok
                                 ' This link is what the existence queries above look up, so
                                 ' running generation again for the same day adds no second line
                                 ' for this item.
-                                pol.OoppOid = oopp.Oid
+                                polozkaFS.OoppOid = oopp.Oid
 
                             End If
                         End If

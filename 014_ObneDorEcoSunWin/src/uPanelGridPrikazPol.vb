@@ -107,8 +107,8 @@ Public Class uPanelGridPrikazPol
     Public Overrides Sub NaplnZoznam()
       lAkoZapnutGridove2 = New AkoZapnutGridove(ObneDor.Fw.Win.eAkeZaznamyGridu.ZatvoreneVypnuteGrupovanie, True, True)
 
-      Me.pridajRiadok("Rozpis zlúčených platieb", "", eRezimTlacaRiadku.ListaScheck, 0, GetType(TlacakHromandaPlatba), GetType(TlacakBaseEmpty),
-                       lAkoZapnutGridove2, GetType(uPanelGridPrikazPol), False, eRezimTlacovychHodnot.ZatvoreneVypnuteGrupovanie, Nothing, eTypStav.MaVlastne, "")
+      Me.pridajRiadok("Rozpis zlúčených platieb", "", 1, 0, GetType(TlacakHromandaPlatba), GetType(TlacakBaseEmpty),
+                       lAkoZapnutGridove2, GetType(uPanelGridPrikazPol), False, 2, Nothing, eTypStav.MaVlastne, "")
 
 
       MyBase.NaplnZoznam()

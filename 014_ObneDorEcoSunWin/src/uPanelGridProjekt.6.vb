@@ -200,7 +200,7 @@ Partial Public Class uPanelGridProjekt
         ' The panel itself is passed as the caller, so the bridge can work with it.
         Dim Mostik As New MostikParams
         Mostik.VolaciObjekt = Me
-        MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(oAplikaciaWin, Volba.zGenZapozickyProjekt, Mostik)
+        MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(oAplikaciaWin, 16, Mostik)
     End Sub
 
     Private Sub BarButtonItemStavZakZapo_ItemClick(sender As Object, e As ItemClickEventArgs) _
@@ -242,7 +242,7 @@ Partial Public Class uPanelGridProjekt
             Mostik.PomocnyDatum = oDate
             Mostik.VolaciObjekt = oPripad
             Mostik.Upanel = Me
-            MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(oAplikaciaWin, Volba.zStavPodkladovaZakaznikov, Mostik)
+            MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(oAplikaciaWin, 15, Mostik)
         End If
 
     End Sub

@@ -5,7 +5,7 @@ Public Class uPanelGridRokCP
     Public Overrides Sub PoInit()
         MyBase.PoInit()
         MyBase.NahradnyTypPreTlacak = "uPanelGridCP"
-        defVolbaTlacak = Win.eVolbaTlacCP.DokladCP
+        defVolbaTlacak = 121
     End Sub
 
     Public ReadOnly Property EditDoklad() As Data.tDokladCP
@@ -30,16 +30,16 @@ Public Class uPanelGridRokCP
         If Not e.Control And e.Alt Then
             Select Case e.KeyCode
                 Case Keys.C
-                    SpolFunES.VytlacDokladCPCD(eTlacCezKlaves.AltPlusKlaves, Win.eVolbaTlacCP.DokladCP, Me, EditDoklad)
+                    SpolFunES.VytlacDokladCPCD(eTlacCezKlaves.AltPlusKlaves, 121, Me, EditDoklad)
                 Case Keys.Z
-                    SpolFunES.VytlacDokladCPCD(eTlacCezKlaves.AltPlusKlaves, Win.eVolbaTlacCP.DokladCPZar, Me, EditDoklad)
+                    SpolFunES.VytlacDokladCPCD(eTlacCezKlaves.AltPlusKlaves, 122, Me, EditDoklad)
             End Select
         ElseIf Not e.Control And Not e.Alt Then
             Select Case e.KeyCode
                 Case Keys.C
-                    SpolFunES.VytlacDokladCPCD(eTlacCezKlaves.Klaves, Win.eVolbaTlacCP.DokladCP, Me, EditDoklad)
+                    SpolFunES.VytlacDokladCPCD(eTlacCezKlaves.Klaves, 121, Me, EditDoklad)
                 Case Keys.Z
-                    SpolFunES.VytlacDokladCPCD(eTlacCezKlaves.Klaves, Win.eVolbaTlacCP.DokladCPZar, Me, EditDoklad)
+                    SpolFunES.VytlacDokladCPCD(eTlacCezKlaves.Klaves, 122, Me, EditDoklad)
             End Select
         End If
     End Sub

@@ -15,7 +15,7 @@ Public Class uPanelGridRokOVFP
         MyBase.PoInit()
 
         NahradnyTypPreTlacak = "uPanelGridOVPFD"
-        defVolbaTlacak = eFormVolba.eOVPFP_TlacPodklad
+        defVolbaTlacak = 172
 
 
         ' Access is read once here, so the correction item's enabled state holds until PoInit runs
@@ -67,16 +67,16 @@ Public Class uPanelGridRokOVFP
     End Sub
 
     Private Sub BarButtonItemDL_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemDL.ItemClick
-        MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(oAplikaciaWin, eFormVolba.eOVPFP_EditZaradDatDlz, New MostikParams With {.Odpoved = True, .Upanel = Me})
+        MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(oAplikaciaWin, 33, New MostikParams With {.Odpoved = True, .Upanel = Me})
     End Sub
 
     Private Sub BarButtonItemFA_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemFA.ItemClick
         ' Same choice as the DL item; only Odpoved differs.
-        MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(oAplikaciaWin, eFormVolba.eOVPFP_EditZaradDatDlz, New MostikParams With {.Odpoved = False, .Upanel = Me})
+        MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(oAplikaciaWin, 33, New MostikParams With {.Odpoved = False, .Upanel = Me})
     End Sub
 
     Private Sub BarButtonItemKorekciaDodanehoMnozstva_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemKorekciaDodanehoMnozstva.ItemClick
-        MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(oAplikaciaWin, eFormVolba.eOVPFP_KorekciaDodMn, New MostikParams With {.ParentObject = EditDoklad, .Upanel = Me})
+        MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(oAplikaciaWin, 37, New MostikParams With {.ParentObject = EditDoklad, .Upanel = Me})
     End Sub
 
 End Class

@@ -157,7 +157,7 @@ Partial Public Class uPanelGridSaldo
         If column.FieldName = $"{NameOf(tSaldo.Organizacia)}.{NameOf(tOrganizacia.Nazov)}" Then
             SetColumnSorting(column, NameOf(tSaldo.DatumSplatnosti))
         ElseIf column.FieldName = $"{NameOf(tSaldo.Typ)}" Then
-            SetColumnSorting(column, NameOf(tDoklad.CisloDokladu))
+            SetColumnSorting(column, NameOf(tSaldo.CisloDokladu))
         End If
     End Sub
 
@@ -251,7 +251,7 @@ Partial Public Class uPanelGridSaldo
     End Sub
 
     Public Shared Sub DajCriteriaPreAnalUcty(ByRef criteriaAnlUcet As CriteriaOperator, predpis As Boolean, lAgenda As eSaldoAgenda)
-        Dim Formatstring As String = String.Format("{0} = ?", NameOf(tAnalitickyUcet.Saldo))
+        Dim Formatstring As String = String.Format("{0} = ?", NameOf(tUcetAnalytika.Saldo))
         ' The Boolean is the value for the "?" placeholder, so the result is analytic accounts
         ' whose Saldo flag is True, AND-ed with the general analytic-account criteria. The result
         ' is returned through the ByRef argument.
@@ -293,7 +293,7 @@ Partial Public Class uPanelGridSaldo
         End If
         If EditSaldo.Tabulka?.Contains(NameOf(tDoklad)) Then
             Params.ParentObject = EditSaldo
-            MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(oAplikaciaWin, MostikFenrevel.cbMostikEcoSun_Odberatelsky.DokladEditDetail, Params)
+            MostikyWinEcosun.Instance.MostikFenrevel.VolajVolbu(oAplikaciaWin, 6, Params)
             ' The document dialog may change this entry, so it is reloaded and only the focused
             ' row is redrawn.
             EditSaldo.DeepReload(False)
@@ -461,7 +461,7 @@ Partial Public Class uPanelGridSaldo
         If EditFormular.EditObject IsNot Nothing Then
             esaldo = EditFormular.EditObject
         End If
-        If EditFormular.EDP.EditMod = EditMod.Insert Or EditFormular.EDP.EditMod = EditMod.Copy Then
+        If EditFormular.EditMod = EditMod.Insert Or EditFormular.EditMod = EditMod.Copy Then
             If esaldo IsNot Nothing Then
                 ' New and copied records are flagged manual, so they open in EditSaldoManual and
                 ' can later be copied and deleted.
