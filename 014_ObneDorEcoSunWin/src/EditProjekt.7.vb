@@ -355,7 +355,7 @@ Partial Public Class EditProjekt
 
         ' zakaznik, organizacia dodavatel
 
-        If MaHodnotu(BEnumGridLookUpEditTypReklamacie.EditValue) AndAlso CType(BEnumGridLookUpEditTypReklamacie.EditValue, Integer) = tPripad.ReklamaciaTypReklamacie.Dodavka Then
+        If MaHodnotu(BEnumGridLookUpEditTypReklamacie.EditValue) AndAlso CType(BEnumGridLookUpEditTypReklamacie.EditValue, Integer) = eTypReklamacie.Dodávateľská Then
 
             ' dodavka
 

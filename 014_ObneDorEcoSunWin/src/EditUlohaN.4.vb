@@ -380,7 +380,7 @@ Partial Public Class EditUlohaN
     End Function
 
     Private Sub EditUloha_AfterSave() Handles Me.AfterSave
-        If IsNotEmpty(Me.EditUloha.NotifikaciaMailSprava) Then
+        If Me.EditUloha.NotifikaciaMailSprava.IsNotEmpty Then
             Info.Vystraha(My.Resources.Pro_EditUlohaN_EMailovaNotifikaciaUlohyNebolaOdoslana, Me.EditUloha.NotifikaciaMailSprava)
             Me.EditUloha.NotifikaciaMailSprava = String.Empty
         End If
@@ -388,7 +388,7 @@ Partial Public Class EditUlohaN
         ' If the refresh fails with a task-type change error, the open calendar form's data source
         ' is reinitialized and the refresh retried once. With no calendar form open, the user is
         ' told to reopen it.
-        Dim refr As New w(AddressOf RefreshKalendarData)
+        Dim refr As New Action(AddressOf RefreshKalendarData)
         Try
             refr()
         Catch ex As InvalidOperationException When uPanelKalendar.JeChybaZmenyTypuUlohy(ex)

@@ -244,8 +244,8 @@ Partial Public Class uPanelGridProjekt
                     ' The current folder is always added on top of the year folders.
                     ido += VratNakladyOasis(prj, osAdresar, 0)
                 End If
-                prj.NakladyMzdove = ss
-                prj.NakladyOasis = ido
+                prj.NakladyPrace = ss
+                prj.NakladyFENREVEL = ido
                 prj.SaveAndCommit()
             Next
             Info.ProgressKoniec()

@@ -111,7 +111,7 @@ Partial Public Class uPanelGridSaldo
         End Get
     End Property
 
-    Public Function FiscalInicializacia() As Boolean
+    Public Function FiscalInicializacia() As Boolean Implements iFiscalEcoSunForm.FiscalInicializacia
         Dim Chyba As String = String.Empty
 
         If Fiscal.DajZobrazujWaitATextPocasKomunikacieSPokladnou(ADE) Then

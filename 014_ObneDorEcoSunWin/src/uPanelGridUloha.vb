@@ -850,11 +850,7 @@ Public Class uPanelGridUloha
         Dim zoznamZaznamov As New List(Of Tuple(Of Guid, String, Integer))
 
         Dim FV As New FormVyberZGridu(oAplikaciaWin, Me.GridView.GridControl.FindForm, pNadpis, "OK",
-                                      pZobrazitVsetky:=False,
-                                      pZobrazitOznacene:=False,
-                                      pZobrazitFiltrovane:=False,
-                                      pSuvisiaceObjekty:=False,
-                                      pTypVyberu:=eTypVyberu.AktualnyZaznam
+                                      defaultVolba:=eTypVyberu.AktualnyZaznam
                                       )
 
         FV.BLookUpEditTypVyberu.PridajItem(eTypVyberu.Znacka)
@@ -1118,7 +1114,7 @@ Public Class uPanelGridUloha
         If PredlojitVacMozno Then
             If (EditFormular.EditMod = EditMod.EmPridaneDetail Or EditFormular.EditMod = EditMod.EmZobrazovacNovehoRiadku) Then
                 If Not EditFormular.ParentObject Is Nothing AndAlso TypeOf EditFormular.ParentObject Is tDoklad Then
-                    zaznam.NastavUlohuPreDoklad(PolozkaDokladu:=CType(EditFormular.ParentObject, tDoklad))
+                    zaznam.NastavUlohuPreDoklad(pDoklad:=CType(EditFormular.ParentObject, tDoklad))
                 End If
             End If
 
