@@ -147,7 +147,7 @@ Partial Public Class EditUloha
     End Sub
 
 
-    Private Function CreateLayoutItem(pole As String, ctrl As Control) As DevExpress.XtraLayout.LayoutControlItem
+    Private Function CreateLayoutItem(pole As String, ctrl As Global.System.Windows.Forms.Control) As DevExpress.XtraLayout.LayoutControlItem
         Dim item1 As DevExpress.XtraLayout.LayoutControlItem = LayoutControlGroupSchvalovanie.AddItem(pole, ctrl)
         item1.Text = pole
         ' The name is built from pole, so pole must be unique among the layout items.

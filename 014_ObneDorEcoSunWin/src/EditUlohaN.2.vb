@@ -302,15 +302,15 @@ Partial Public Class EditUlohaN
     Private Sub NastavLinkTexty()
         ' Each link shows the referenced object's LogString and is hidden when the reference is
         ' empty.
-        If EditObject.SpolocnaUloha IsNot Nothing Then
-            BLinkLabelSpolocna.Text = EditObject.SpolocnaUloha.LogString
+        If EditUloha.SpolocnaUloha IsNot Nothing Then
+            BLinkLabelSpolocna.Text = EditUloha.SpolocnaUloha.LogString
             BLinkLabelSpolocna.Visible = True
         Else
             BLinkLabelSpolocna.Text = String.Empty
             BLinkLabelSpolocna.Visible = False
         End If
-        If EditObject.NadUloha IsNot Nothing Then
-            BLinkLabelNadUloha.Text = EditObject.NadUloha.LogString
+        If EditUloha.NadUloha IsNot Nothing Then
+            BLinkLabelNadUloha.Text = EditUloha.NadUloha.LogString
         Else
             BLinkLabelNadUloha.Text = String.Empty
             BLinkLabelNadUloha.Visible = False
@@ -323,8 +323,8 @@ Partial Public Class EditUlohaN
         End If
         ' This must come after the mail assignment above so a newly linked parent mail shows in
         ' the link.
-        If EditObject.Posta IsNot Nothing Then
-            BLinkLabelPosta.Text = EditObject.Posta.LogString
+        If EditUloha.Posta IsNot Nothing Then
+            BLinkLabelPosta.Text = EditUloha.Posta.LogString
         Else
             BLinkLabelPosta.Text = String.Empty
             BLinkLabelPosta.Visible = False

@@ -5,4 +5,12 @@ Partial Public Class _frmEditDetail
     Public Overridable Sub PripravTlac(ByRef reportName As String, ByVal lenReport As Boolean, Optional ByVal lenOzna As Boolean = False)
     End Sub
 
+    ''' <summary>
+    ''' The first hook of the form's Load, before PoInitEditObject: a form readies what its panels need from the
+    ''' parameters here (014 EditUlohaN builds its scheduler from EDP.PomocnyObjekt; EditUloha, 020 and 035 forms
+    ''' override it too). The base has nothing to ready.
+    ''' </summary>
+    Public Overridable Sub InitPred()
+    End Sub
+
 End Class

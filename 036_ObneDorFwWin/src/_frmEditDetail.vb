@@ -263,6 +263,7 @@ Public Class _frmEditDetail
     End Function
 
     Private Sub _frmEditDetail_Load(sender As Object, e As EventArgs) Handles Me.Load
+        InitPred()
         PoInitEditObject()
         NastavOpravneniaOpravaNovy()
         If _editMod = EditMod.Prezeranie Then _readOnly = True
