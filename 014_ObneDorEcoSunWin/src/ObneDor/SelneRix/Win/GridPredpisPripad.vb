@@ -38,7 +38,7 @@ Public Class GridPredpisPripad : Inherits bXtraFormSelneRix
         Dim lUOW As New UnitOfWorkSelneRix(Me.AplikaciaData)
         Dim lSource = New XPServerCollectionSourceSun(lUOW, GetType(tPredpisPripad))
 
-        Me.PanelGridSablona.InitAsParent(lSource, GetType(Win.EditPredpisProjektu), Me.AplikaciaWin, False, False)
+        Me.PanelGridSablona.InitAsParent(lSource, GetType(Global.ObneDor.SelneRix.Win.EditPredpisProjektu), Me.AplikaciaWin, False, False)
 
         If PanelGridSablona.Rezim = ePanelRezim.VyberAPripadne Then
             ' Keep the caption if it already reads as applying a template to a case; otherwise
