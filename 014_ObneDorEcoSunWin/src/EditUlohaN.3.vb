@@ -242,7 +242,7 @@ Partial Public Class EditUlohaN
         BindXpoTextEdit(BMemoEditPopisSchodzky, tUloha.Fields.PopisUlohy.PropertyName)
         BindXpoTextEdit(bTextEditMiesto, tUloha.Fields.Miesto.PropertyName)
 
-        BMemoEditKomentar.DataBindings.Add(New Binding("Text", EditCollection, tAktivita.Fields.PopisAktivity.PropertyName, True))
+        BMemoEditKomentar.DataBindings.Add(New Binding("Text", EditCollection, tUloha.Fields.PopisAktivity.PropertyName, True))
 
         ' The leading ddd adds the abbreviated weekday to the deadline. The other date editors
         ' omit it.
@@ -304,7 +304,7 @@ Partial Public Class EditUlohaN
 
         If AplikaciaData.DajViditelnost("CrmModulyVykazyPrac") Or AplikaciaData.DajViditelnost("VtzModulyVykazyPrac") Then
             BindXpoLookup(BLookUpEditXnoVykazPrac, tPraca.Fields.PopisPrace.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tPraca), CriteriaOperator.Parse("Uloha = ? ", DirectCast(EditObject, tUloha).Oid)),
-                          String.Empty, {tPraca.Fields.PopisPrace.PropertyName}, Nothing, 0)
+                          String.Empty, {tPraca.Fields.PopisPrace.PropertyName}, 0)
             ' Only work reports with both dates set and the end after the start are summed. With
             ' no such report, Evaluate gives no value and the label stays empty. The report list
             ' above filters by Oid, while this criterion passes the task object itself.
