@@ -54,7 +54,7 @@ Partial Class GridCisDefPrehliadkyUTZ
         Me.UPanelGridCisDefPrehliadkyUTZ.filteringUIContext = Nothing
         Me.UPanelGridCisDefPrehliadkyUTZ.FormatColumnsDict = Nothing
         Me.UPanelGridCisDefPrehliadkyUTZ.GridID = Nothing
-        Me.UPanelGridCisDefPrehliadkyUTZ.GridStatusBar = DevExpress.XtraEditors.FlatStyle.Flat
+        Me.UPanelGridCisDefPrehliadkyUTZ.GridStatusBar = System.Windows.Forms.FlatStyle.Flat
         Me.UPanelGridCisDefPrehliadkyUTZ.IsLinqDatasource = False
         Me.UPanelGridCisDefPrehliadkyUTZ.jePrezeraciMod = False
         Me.UPanelGridCisDefPrehliadkyUTZ.LinqIFSource = Nothing

@@ -24,4 +24,6 @@ Public Class RepositoryItemButtonEditMultiLine
     Public Property AcceptsReturn As Boolean = True
     Public Property AcceptsTab As Boolean
     Public Property ScrollBars As ScrollBars = ScrollBars.Vertical
+    ' Lines the editor shows (designers set 0: as many as its height gives).
+    Public Property LinesCount As Integer
 End Class

@@ -55,6 +55,8 @@ Public Enum eDennikAgenda 'tabuľka CMax.EK_Dennik POLE ID_Agenda
     <Description("OASIS")> OASIS = 10
     <Description("PAM")> PAM = 11
     <Description("Majetok")> Majetok = 12
+    ' Names another version of the program uses (014 r5f callers).
+    Uctovny = UctovnaDavka
 End Enum
 
 #Region "VTZ"

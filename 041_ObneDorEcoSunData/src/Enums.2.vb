@@ -160,6 +160,10 @@ Public Enum eFormaUhradyOrg
     <Description("Online zaplatené")> OnlineZaplatene = 90
     <Description("Online prevod na účet")> OnlinePrevodNaUcet = 91
     Iná = 99
+    ' Names another version of the program uses (014 r5f callers).
+    Kurier = 100
+    Sporo = 101
+    VlastíZákazník = 102
 End Enum
 
 ''' <summary> Hladina DPH v tabuľke </summary>
@@ -167,6 +171,9 @@ Public Enum eDphTyp
     Základná = 100
     Znížená = 200
     Nulová = 300
+    ' Names another version of the program uses (014 r5f callers).
+    DphTuz = 400
+    MaloobchodPF = 500
 End Enum
 
 ''' <summary> Hladina DPH v tabuľke </summary>
@@ -178,6 +185,11 @@ Public Enum eDphTyp1
     Základná_Znížená = 100
     Základná_Znížená_2 = 200
     Nulová = 300
+    ' Names another version of the program uses (014 r5f callers).
+    DphZakladna = Základná_Znížená
+    DphTuz = 400
+    Zahranicny = 500
+    Tuzemsko = 600
 End Enum
 
 ''' <summary> Druh dokladu pre potreby elektronickej faktúry </summary>
@@ -522,6 +534,11 @@ End Enum
 Public Enum eDphPV
     <Description("Daň na vstupe")> Daň_na_vstupe = 100
     <Description("Daň na výstupe")> Daň_na_výstupe = 200
+    ' Names another version of the program uses (014 r5f callers).
+    Prijem = 201
+    Vydaj = 202
+    Neurcene = 203
+    Ziadne = 204
 End Enum
 
 Public Enum eDphPlatca

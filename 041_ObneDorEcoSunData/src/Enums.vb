@@ -170,6 +170,8 @@ End Enum
 Public Enum EnumTypMailingu
     Štandard = 0
     Registračné = 1
+    ' Names another version of the program uses (014 r5f callers).
+    Newsletter = Štandard
 End Enum
 
 Public Enum EnumStavMailingu
@@ -177,6 +179,8 @@ Public Enum EnumStavMailingu
     Odoslané = 1
     Chyba = 2
     Koncept = 3
+    ' Names another version of the program uses (014 r5f callers).
+    PrazdnyStav = 4
 End Enum
 
 Public Enum EnumTypReviznejSpravy
@@ -506,6 +510,8 @@ Public Enum EnumTypPartnera
     ''' Nezaradený at 100 has only an English description, unlike the members above it.
     ''' </summary>
     <ObneDor.Fw.Data.DescriptionEN("Omited")> Nezaradený = 100
+    ' Names another version of the program uses (014 r5f callers).
+    BytovyDom = 101
 End Enum
 
 Public Enum EnumTypViazaciehoProstriedku

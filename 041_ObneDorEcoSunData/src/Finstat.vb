@@ -45,4 +45,69 @@ Public Class Finstat
         Return (Nothing, $"Služba Finstat nie je dostupná, údaje k IČO {ICO} nie je možné načítať.")
     End Function
 
+    ''' <summary>
+    ''' Names of a company found by part of its name (014 EditOrganizaciaN's lookup). The register service cannot be
+    ''' reached from this program's environment, so the lookup says so with an exception, which the caller shows.
+    ''' </summary>
+    Public Function GetCompanies(ByVal Nazov As String) As FinstatApi.ApiAutocomplete.Company()
+        If Not _Inicializovane Then Throw New InvalidOperationException("Prístup na Finstat nie je inicializovaný.")
+        Throw New InvalidOperationException($"Služba Finstat nie je dostupná, firmy podľa názvu {Nazov} nie je možné vyhľadať.")
+    End Function
+
+    ''' <summary>
+    ''' Writes the register record into the organization: IČO, name and billing address (a new address when it has
+    ''' none), then the other details (NaplnOrganizaciuDalsimi).
+    ''' </summary>
+    Public Sub NaplnOrganizaciu(ByVal Organizacia As tOrganizacia, ByVal company As DetailResult)
+        If Organizacia Is Nothing OrElse company Is Nothing Then Return
+        Dim adresa = Organizacia.FakturacnaAdresa
+        If adresa Is Nothing Then
+            adresa = New tAdresa(Organizacia.Uow)
+            Organizacia.Adresy.Add(adresa)
+            Organizacia.FakturacnaAdresa = adresa
+        End If
+        Organizacia.ICO = company.Ico
+        Organizacia.Nazov = Left(company.Name, ADE.GetMaxPropertySize(GetType(tOrganizacia), "Nazov", False))
+        adresa.Ulica = $"{company.Street} {company.StreetNumber}".Trim()
+        adresa.Mesto = company.City
+        adresa.PSC = company.ZipCode
+        NaplnOrganizaciuDalsimi(Organizacia, company)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the details other than name and address: IČ DPH, DIČ (kept when the register has none), the dates of
+    ''' foundation and dissolution; a dissolved company is marked invalid.
+    ''' </summary>
+    Public Sub NaplnOrganizaciuDalsimi(ByVal Organizacia As tOrganizacia, ByVal company As DetailResult)
+        If Organizacia Is Nothing OrElse company Is Nothing Then Return
+        Organizacia.ICDPH = company.IcDPH
+        If company.Dic.IsNotEmpty Then Organizacia.DIC = company.Dic
+        Organizacia.DatumVzniku = If(company.Created, Nothing)
+        Organizacia.DatumZrusenia = If(company.Cancelled, Nothing)
+        If Organizacia.DatumZrusenia <> Nothing Then Organizacia.Neplatny = True
+    End Sub
+
+    ''' <summary> The company's page, its debts page and its insolvency page on the register's web (as SlovenskoDigital.Web). </summary>
+    Public Function Web(ByVal company As DetailResult) As String
+        Return "www.finstat.sk/" & company.Ico
+    End Function
+
+    Public Function WebDlznik(ByVal company As DetailResult) As String
+        Return "www.finstat.sk/" & company.Ico & "/dlhy_nedoplatky"
+    End Function
+
+    Public Function WebKonkurz(ByVal company As DetailResult) As String
+        Return "www.finstat.sk/" & company.Ico & "/konkurzy_restrukturalizacie"
+    End Function
+
+    ''' <summary> Label text: whether the company is on a list of debtors. </summary>
+    Public Function TextDlhy(ByVal company As DetailResult) As String
+        Return If(company.PaymentOrderWarning OrElse company.HasDebt, "Dlžník: firma je v zozname dlžníkov", "Dlžník: bez záznamu")
+    End Function
+
+    ''' <summary> Label text: whether the company is in bankruptcy or restructuring. </summary>
+    Public Function TextKonkurz(ByVal company As DetailResult) As String
+        Return If(company.Warning OrElse company.HasKaR, "Konkurz / reštrukturalizácia: áno", "Konkurz / reštrukturalizácia: bez záznamu")
+    End Function
+
 End Class

@@ -459,6 +459,8 @@ Public Enum eTypLicencieFENREVEL
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieMELVAVEL
@@ -473,6 +475,8 @@ Public Enum eTypLicenciePU
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieVTZ
@@ -480,6 +484,8 @@ Public Enum eTypLicencieVTZ
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieUTZ
@@ -487,6 +493,8 @@ Public Enum eTypLicencieUTZ
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieCMMS
@@ -494,6 +502,8 @@ Public Enum eTypLicencieCMMS
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicenciePam
@@ -501,6 +511,10 @@ Public Enum eTypLicenciePam
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
+    Predajna = 5
+    Wifi = 6
 End Enum
 
 Public Enum eTypLicencieJU
@@ -508,6 +522,8 @@ Public Enum eTypLicencieJU
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieEsw
@@ -523,6 +539,8 @@ Public Enum eTypLicencieCRM
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicenciePRO
@@ -530,6 +548,8 @@ Public Enum eTypLicenciePRO
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieSHOP
@@ -537,6 +557,8 @@ Public Enum eTypLicencieSHOP
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieESC
@@ -544,6 +566,8 @@ Public Enum eTypLicencieESC
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieBI
@@ -555,6 +579,8 @@ Public Enum eTypLicencieBI
     Premium = 2
     <ObneDor.Fw.Data.DescriptionEn("Individual")>
     Individuálna = 3
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 
@@ -590,6 +616,8 @@ Public Enum eTypPripadu
     Ponuka = 6
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Servis - školenie")> <ObneDor.Fw.Data.DescriptionEn("Service - training")>
     ServisSkoleni = 7
+    ' Names another version of the program uses (014 r5f callers).
+    Varianta = 8
 End Enum
 
 
@@ -781,6 +809,9 @@ Public Enum eTypUdrzby
     Neplánovaná = 1
     <ObneDor.Fw.Data.DescriptionEn("Predictive")>
     Prediktívna = 2
+    ' Names another version of the program uses (014 r5f callers).
+    Poziadavka = 3
+    Nepovolena = 4
 End Enum
 
 Public Enum eTypAkcie
@@ -923,6 +954,9 @@ Public Enum eTypRegMailing
     Null = 0
     Registrované = 1
     Potvrdenie = 2
+    ' Names another version of the program uses (014 r5f callers).
+    RegZozmiény = 3
+    RegNovy = 4
 End Enum
 
 Public Enum eTypUpomienky

@@ -21,6 +21,8 @@ Public Class ZlavyHelperDataBase
         IndividualnNaPolozku = 10
         MnozstevnaNaPolozku = 60
         TovarOdberNaPolozku = 70
+        ' Names another version of the program uses (014 r5f callers).
+        IridiOdberatelZlava = 80
     End Enum
 
     Public ReadOnly Property NastaveniaOasisGlobal As tNastaveniaOasisGlobal

@@ -143,6 +143,9 @@ Public Enum ePoklPohyb
 	<ObneDor.Fw.Data.OrderByValue(1)> Príjem = 0
 	<ObneDor.Fw.Data.OrderByValue(2)> Výdaj = 1
 	<ObneDor.Fw.Data.OrderByValue(0)> Nič = 9
+	' Names another version of the program uses (014 r5f callers).
+	Neurcene = 10
+	PrijemVydaj = 11
 End Enum
 #End Region
 
@@ -232,11 +235,16 @@ Public Enum eMajetokOdpis
 	Zrýchlený = 1
 	RovnomernýMesačný = 2
 	Nezmenený = 9
+	' Names another version of the program uses (014 r5f callers).
+	Nezvolene = 10
+	Clenenym = 11
 End Enum
 
 Public Enum eMajetokOdpis1rok
 	<Description("Alikvótne")> Alikvotne = 0
 	<Description("Plnou čiastkou")> Plnou_čiastkou = 1
+	' Names another version of the program uses (014 r5f callers).
+	Nevykonava = 2
 End Enum
 
 Public Enum eMajetokTyp

@@ -19,6 +19,9 @@ Public Enum eModulPredkontPu
 	Všetky = 0
 	Pokladňa = 1
 	Banka = 2
+	' Names another version of the program uses (014 r5f callers).
+	Prijemka = 3
+	Vydajka = 4
 End Enum
 
 ''' <summary>

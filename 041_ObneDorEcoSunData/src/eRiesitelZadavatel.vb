@@ -18,6 +18,8 @@ Public Enum eSablonaUlohaZodpovedny
 	<DescriptionEN("Case requester")>
 	ZadávateľPrípadu
 
+	' Names another version of the program uses (014 r5f callers).
+	VybratSamSebe = VybranýPoužívateľ
 End Enum
 
 ''' <summary>

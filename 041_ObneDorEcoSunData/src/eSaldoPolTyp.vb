@@ -5,4 +5,6 @@ Public Enum eSaldoPolTyp
     Žiadny
     Úhrada
     Predpis
+    ' Names another version of the program uses (014 r5f callers).
+    ZapisZoNorritec = 3
 End Enum

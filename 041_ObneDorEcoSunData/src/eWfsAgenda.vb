@@ -35,4 +35,9 @@ Public Enum eWfsAgenda
     <DescriptionEN("Contract - invoice payment")> ZmluvaUhradaFaktura = 90
     <Description("Iná")>
     <DescriptionEN("Other")> iny = 999
+    ' Names another version of the program uses (014 r5f callers).
+    DevBug = 1000
+    BugTest = 1001
+    Test = 1002
+    ZazamnanieOSebe = 1003
 End Enum

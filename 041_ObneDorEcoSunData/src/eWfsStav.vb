@@ -12,4 +12,7 @@ Public Enum eWfsStav
     <DescriptionEN("Completed")> Ukončené = 4
     ' A name other files use for the member above.
     Neuspech = Zamietnuté
+    ' Names another version of the program uses (014 r5f callers).
+    Schvaluje = Prebieha
+    PripravenyNaSchvalenie = 5
 End Enum

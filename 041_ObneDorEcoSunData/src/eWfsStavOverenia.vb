@@ -14,4 +14,6 @@ Public Enum eWfsStavOverenia
     NaOverenie = Prebieha
     Overeny = Overené
     Zamietnuty = Zamietnuté
+    ' Names another version of the program uses (014 r5f callers).
+    PripravenyNaSchvalenie = Schvalovanie
 End Enum

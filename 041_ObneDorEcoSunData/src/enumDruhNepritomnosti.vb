@@ -197,4 +197,29 @@ Public Enum enumDruhNepritomnosti
     Nemoc_Choroba_z_povolania = Pracovný_úraz
     Starostlivosť_o_dieťa_70_RP = Materské
 
+    ' Kinds another version of the program names (014 EditZiadankaTyp removes them from its picker); values and display order follow the last member.
+    <DC.OrderByValue(41)> Nie = 4851
+    <DC.OrderByValue(42)> DovolenkaNeplatnePolovicna = 4852
+    <DC.OrderByValue(43)> SluzobnaCestaPN = 4853
+    <DC.OrderByValue(44)> PN_Nemocenske_Dlho_ako_3_8_dni = 4854
+    <DC.OrderByValue(45)> DovolenkaRocnaDovoleny = 4855
+    <DC.OrderByValue(46)> PN_NAhradyDoLimitu = 4856
+    <DC.OrderByValue(47)> DovolenkaRocnaNedeliteľná = 4857
+    <DC.OrderByValue(48)> NeplatnePolovicneNemocenske = 4858
+    <DC.OrderByValue(49)> PN_DovolenkaTatoPolovicna = 4859
+    <DC.OrderByValue(50)> NahradneVolnoKudaMimoPN = 4860
+    <DC.OrderByValue(51)> NahradneVoľnoZManzelstva = 4861
+    <DC.OrderByValue(52)> ocrDovolenkaRocnaHodinova = 4862
+    <DC.OrderByValue(53)> NahradneVoľnoSÚkonomVS_NVS_S = 4863
+    <DC.OrderByValue(54)> NV_DO_MAX_1_5_hod = 4864
+    <DC.OrderByValue(55)> NahradneVolnoDoMax_3_hod = 4865
+    <DC.OrderByValue(56)> NahradneVoľnoDost_4_Po_MIN_5smer = 4866
+    <DC.OrderByValue(57)> NahradneVoľnoDo_Min_2hod_KratkodobeUvolnenieJednotlivé_eSvaloDoMAX_1_5_hod = 4867
+    <DC.OrderByValue(58)> NahrVolnoKratkodobUvoln_eSvaloAleboKrUvolnenie = 4868
+    <DC.OrderByValue(59)> OCR_eSvaloAleboKratkodobeUvolnenie_A_do_max_1_5 = 4869
+    <DC.OrderByValue(60)> NahrVolnoKratkodobUvoln_eSvaloAleboKrUvolnenie_Min_3Vycistit = 4870
+    <DC.OrderByValue(61)> ZamestnanecAleboRodic_LenZaPlatOdmena = 4871
+    <DC.OrderByValue(62)> MaterskaPrvaPomoc = 4872
+    <DC.OrderByValue(63)> RehabilitacnyPobyt = 4873
+    <DC.OrderByValue(64)> [Default] = 4874
 End Enum

@@ -672,6 +672,9 @@ Public Class tNastaveniaShopGlobal
         <DescriptionEN("Discounts defined on card type")>
         PodlaTypuKarty = 10
 
+        ' Names another version of the program uses (014 r5f callers).
+        BuducaSpotreba = 11
+        KreditPolicaj = 12
     End Enum
 
     ''' <summary>

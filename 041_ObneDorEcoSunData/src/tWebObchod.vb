@@ -167,6 +167,8 @@ Public Class tWebObchod
         ''' given 6 to 8 without checking existing rows.
         ''' </summary>
         <Description("Podľa služby")> PodlaSluzby = 9
+        ' Names another version of the program uses (014 r5f callers).
+        Generator = 10
     End Enum
 
     <ShowInGrid()>

@@ -26,7 +26,7 @@ namespace DevExpress.XtraEditors
     public enum SplitFixedPanel { None, Panel1, Panel2 }
     public enum SplitCollapsePanel { None, Panel1, Panel2 }
     public enum SplitPanelVisibility { Both, Panel1, Panel2 }
-    public enum NavigatorButtonsTextLocation { None, Begin, Center, End }
+    public enum NavigatorButtonsTextLocation { None, Begin, Center, End, Default }
     public enum StatusBarMode { underGrid }
     public enum ErrorIconAlignment2 { }
     public enum FilterControlAllowAggregateEditing { No, Aggregate, AggregateWithCondition }
