@@ -514,7 +514,7 @@ Public Class EditImportXLS2
             If Me.ComboBoxEdit1.EditValue Is Nothing Then Exit Sub
             Dim typXmlImportuNazov As ZoznamComba = Me.ComboBoxEdit1.EditValue
             ' Type none cannot be imported.
-            If typXmlImportuNazov.TypExcelImportu = eImportTypCislo.none Then Exit Sub
+            If typXmlImportuNazov.TypExcelImportu = TypExcelImportu.Nedefinovany Then Exit Sub
             Dim vyberamSubor As Boolean = False
             ' With no file, or a file that no longer exists, only the picker is shown. The import
             ' runs on the next click.
@@ -872,6 +872,14 @@ Public Class EditImportXLS2
         If EditObject?.NovyZaznam Then
             BImageComboBoxEditSposobImportu.EditValue = eSposobImportu.IbaPridavat
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The update of the definition from the template (BSimpleButton2) needs a chosen import type and its loaded
+    ''' definition, so its layout item shows only then. View mode and a missing right disable it (EditHS_Load).
+    ''' </summary>
+    Private Sub ViditelnostAktualizacie()
+        LayoutControlItem2.Visibility = If(ComboBoxEdit1.EditValue IsNot Nothing AndAlso lxmldoc IsNot Nothing, DevExpress.XtraLayout.Utils.LayoutVisibility.Always, DevExpress.XtraLayout.Utils.LayoutVisibility.Never)
     End Sub
 
     Private Sub ComboBoxEdit1_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles ComboBoxEdit1.SelectedIndexChanged

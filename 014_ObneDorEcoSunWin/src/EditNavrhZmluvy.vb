@@ -109,7 +109,7 @@ Partial Public Class EditNavrhZmluvy
         End If
 
         ' The supplier-side representative may only be a person of the own organization.
-        Dim xpvw As String = TypesEcoSun.Organizacia
+        Dim xpvw As String = NameOf(tOsoba.Organizacia)
         Dim TypFa = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}.Oid = ? ",
                                             xpvw), DirectCast(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia.Oid)
         Dim lXPView = New fwData.XpViewSun(EditUnitOfWork, GetType(tOsoba)) With {
@@ -153,10 +153,10 @@ Partial Public Class EditNavrhZmluvy
         BindXpoLookupView(BLookUpEditXnoAdresaDorucenia, "OsobaAleboAdresa", AdresyAll, "AdresaDorucenia!",
                           New String() {"$OsobaAleboAdresa",
                                         "CelaAdresa",
-                                        $"{tAdresa.TypesTAdresa.Prevadzka}.{tAdresa.TypesTAdresa.IdPrevadzky}",
-                                        $"{tAdresa.TypesTAdresa.Prevadzka}.{tAdresa.TypesTAdresa.Nazov}",
-                                        $"{tAdresa.TypesTAdresa.Osoba}.{tAdresa.TypesTAdresa.CeleMenoBezFunkcie}",
-                                        $"{tAdresa.TypesTAdresa.Stat}.{tAdresa.TypesTAdresa.Stat}"
+                                        $"{NameOf(tAdresa.Prevadzka)}.{NameOf(tPrevadzka.IdPrevadzky)}",
+                                        $"{NameOf(tAdresa.Prevadzka)}.{NameOf(tPrevadzka.Nazov)}",
+                                        $"{NameOf(tAdresa.Osoba)}.{NameOf(tOsoba.CeleMenoBezFunkcie)}",
+                                        $"{NameOf(tAdresa.Stat)}.{NameOf(tStat.Stat)}"
                                         }, 0)
         DirectCast(BLookUpEditXnoAdresaDorucenia, DevExpress.XtraEditors.LookUpEdit).Properties.Columns(1).Caption = My.Resources.Pro_EditNavrhZmluvy_IDPrevadzky
         BindXpoTextEdit(BTextEdit1, "Text1")
@@ -232,7 +232,7 @@ Partial Public Class EditNavrhZmluvy
             lXPViewOsobyOrg.Criteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("Organizacia.Oid = ?",
                                                                                         lOrganizacia.Oid)
             col.Filter = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?",
-                                                                                        TypesEcoSun.Organizacia),
+                                                                                        NameOf(tOsoba.Organizacia)),
                                                                                         lOrganizacia.Oid)
         Else
             lXPViewOsobyOrg.Criteria = Nothing
@@ -315,27 +315,27 @@ Partial Public Class EditNavrhZmluvy
         If page Is BXtraTabPagePoznamka Then
             Dim rtf As New RTFpanel
             page.AddUserControl(rtf, Nothing)
-            BindXpoRtfPanel(rtf, TypesTZmluvaNavrh.Poznamka)
+            BindXpoRtfPanel(rtf, NameOf(tZmluvaNavrh.Poznamka))
 
         ElseIf page Is BXtraTabPagePrilohy Then
             Dim gridP As New uPanelGridFileEcoSun
             page.AddPanel(gridP, LayNew)
-            gridP.InitAsChildEdit(EditObject, TypesTZmluvaNavrh.Prilohy, Nothing, AplikaciaWin, False, Nothing, True)
+            gridP.InitAsChildEdit(EditObject, NameOf(tZmluvaNavrh.Prilohy), Nothing, AplikaciaWin, False, Nothing, True)
         ElseIf page Is BXtraTabPagePolozky Then
             Dim gridP As New uPanelGridNavrhyZmluvPolozky
             page.AddPanel(gridP, LayNew)
             gridP.DC_Postfix = "Navrh"
-            gridP.InitAsChildEdit(EditObject, TypesTZmluvaNavrh.Polozky, GetType(EditNavrhZmluvyPolozka), AplikaciaWin, True, Nothing, True)
+            gridP.InitAsChildEdit(EditObject, NameOf(tZmluvaNavrh.Polozky), GetType(EditNavrhZmluvyPolozka), AplikaciaWin, True, Nothing, True)
         ElseIf page Is BXtraTabPagePredmety Then
             Dim gridP As New uPanelGridNavrhyZmluvPredmety
             page.AddPanel(gridP, LayNew)
             ' Subjects are bound through the base contract type and edited with the contract
             ' subject form, so that editor is shared with contracts.
-            gridP.InitAsChildEdit(EditObject, TypesTZmluvaBase.Predmety, GetType(EditZmluvaPredmet), AplikaciaWin, True, Nothing, True)
+            gridP.InitAsChildEdit(EditObject, NameOf(tZmluvaBase.Predmety), GetType(EditZmluvaPredmet), AplikaciaWin, True, Nothing, True)
         ElseIf page Is BXtraTabPageKontakty Then
             Dim rtf As New RTFpanel
             page.AddUserControl(rtf, Nothing)
-            BindXpoRtfPanel(rtf, TypesTZmluvaNavrh.Kontakty)
+            BindXpoRtfPanel(rtf, NameOf(tZmluvaNavrh.Kontakty))
         End If
 
     End Sub

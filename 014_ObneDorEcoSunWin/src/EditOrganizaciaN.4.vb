@@ -104,21 +104,21 @@ Partial Public Class EditOrganizaciaN
                 If Pro = -1 Then
                     Exit Sub
                 End If
-                slovnik.Add(NameOf(licencie.lNumPro), Pro)
+                slovnik.Add("lNumPro", Pro)
             End If
             If licencie.AppCrm = True Then
                 Crm = licencie.AppCrmLimit
                 If Crm = -1 Then
                     Exit Sub
                 End If
-                slovnik.Add(NameOf(licencie.lNumCrm), Crm)
+                slovnik.Add("lNumCrm", Crm)
             End If
             If licencie.AppVtz = True Then
                 Vtz = licencie.AppVtzLimit
                 If Vtz = -1 Then
                     Exit Sub
                 End If
-                slovnik.Add(NameOf(licencie.lNumVtz), Vtz)
+                slovnik.Add("lNumVtz", Vtz)
             End If
 
             ' If any of these modules is enabled, the record count is not checked.
@@ -132,11 +132,11 @@ Partial Public Class EditOrganizaciaN
 
                     If LicencieMax.Key IsNot Nothing Then
                         Select Case LicencieMax.Key
-                            Case NameOf(licencie.lNumPro)
+                            Case "lNumPro"
                                 AplikaciaWin.SpolocneAppWin.LicenciaPocet(EditUnitOfWork, GetType(tOrganizacia), NameOf(licencie.AppProLimit), Me, NameOf(licencie.AppProDemo), 10, Nothing)
-                            Case NameOf(licencie.lNumCrm)
+                            Case "lNumCrm"
                                 AplikaciaWin.SpolocneAppWin.LicenciaPocet(EditUnitOfWork, GetType(tOrganizacia), NameOf(licencie.AppCrmLimit), Me, NameOf(licencie.AppCrmDemo), 10, Nothing)
-                            Case NameOf(licencie.lNumVtz)
+                            Case "lNumVtz"
                                 AplikaciaWin.SpolocneAppWin.LicenciaPocet(EditUnitOfWork, GetType(tOrganizacia), NameOf(licencie.AppVtzLimit), Me, NameOf(licencie.AppVtzDemo), 2, Nothing)
                             Case Else
                                 AplikaciaWin.SpolocneAppWin.LicenciaPocet(EditUnitOfWork, GetType(tOrganizacia), NameOf(licencie.AppProLimit), Me, NameOf(licencie.AppProDemo), 1, Nothing)

@@ -126,7 +126,7 @@ Partial Public Class EditOrganizaciaN
         ' the dash, or the whole text if there is none. For "EcoSun - PAM", InStr gives 8 and
         ' Substring(8) gives " PAM". The tax office field stays visible only when that part is
         ' "pam".
-        If Trim(frmMain.MenuText.ToLower.Substring(InStr(frmMain.MenuText.ToLower, "-"))).ToLower = "pam" Then
+        If Trim(MainForm.MenuText.ToLower.Substring(InStr(MainForm.MenuText.ToLower, "-"))).ToLower = "pam" Then
         Else
             LayoutControlItemDanovyUrad.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
         End If

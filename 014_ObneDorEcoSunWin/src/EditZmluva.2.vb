@@ -115,7 +115,7 @@ Partial Public Class EditZmluva
             panelPolozkyNavrhu.InitAsChildEdit(EditObject, "PolozkyNavrhu", GetType(EditNavrhZmluvyPolozka), AplikaciaWin, True, Nothing, True)
         ElseIf page Is BXtraTabPageFa Then
             Dim uPanelGridFaktury As New uPanelGridRokVE
-            uPanelGridFaktury.RokProperty = NameOf(tZmluvaBase.RokVE)
+            uPanelGridFaktury.RokProperty = NameOf(tZmluva.RokVE)
             uPanelGridFaktury.DC_Postfix = "VEFA"
             uPanelGridFaktury.Name = "UPanelGridVE"
             page.AddPanel(uPanelGridFaktury, LayNew)

@@ -115,12 +115,12 @@ Public Class FormZavierkoveKrFa
             ' Takes purchase and sales invoices with a currency and a non-zero balance, then drops
             ' those already holding a closing difference; that check runs in memory after ToList.
             ZoznamTmp = (From s In uow.Query(Of tSaldo)()
-                         Where (s.Agenda = EnumRozsireneKnihy.PP Or s.Agenda = EnumRozsireneKnihy.FP) And s.Rozdiel <> 0D And s.Mena IsNot Nothing And
+                         Where (s.Agenda = eSaldoAgenda.FaktúryVystavené Or s.Agenda = eSaldoAgenda.FaktúryPrijaté) And s.Rozdiel <> 0D And s.Mena IsNot Nothing And
                                s.Datum.Year <= cdj
                          Select s).ToList.Where(Function(s) Not s.MaZavierkovyKR(cdj, 0)).ToList
         Else
             ZoznamTmp = (From s In uow.Query(Of tSaldo)()
-                         Where (s.Agenda = EnumRozsireneKnihy.PP Or s.Agenda = EnumRozsireneKnihy.FP) And s.Rozdiel <> 0D And s.Mena IsNot Nothing And
+                         Where (s.Agenda = eSaldoAgenda.FaktúryVystavené Or s.Agenda = eSaldoAgenda.FaktúryPrijaté) And s.Rozdiel <> 0D And s.Mena IsNot Nothing And
                                s.Datum <= datum
                          Select s).ToList.Where(Function(s) Not s.MaZavierkovyKR(datum, 0)).ToList
         End If

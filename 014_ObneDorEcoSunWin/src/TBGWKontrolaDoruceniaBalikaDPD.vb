@@ -21,7 +21,7 @@ Public Class TBGWKontrolaDoruceniaBalikaDPD
     ''' returns is processed directly.
     ''' </summary>
     Public Sub Execute()
-        Using myLogger As IFileLogger = Logger.GetLogger(AplData, "DpdLogSubor", True, True, True, "txt", "")
+        Using myLogger As EcoSun.Data.IFileLogger = Logger.GetLogger(AplData, "DpdLogSubor", True, True, True, "txt", "")
             Dim aplWin As AplikaciaWinEcoSun = AplData.odkazAplikaciaWin
 
             Call MailyEcoSun.Start(AplData)

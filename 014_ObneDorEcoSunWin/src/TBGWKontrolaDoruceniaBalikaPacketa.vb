@@ -27,7 +27,7 @@ Public Class TBGWKontrolaDoruceniaBalikaPacketa
         ' logged.
         If service.CanExecute() Then
 
-            Using myFileLogger As IFileLogger = Logger.GetLogger(AplData, "PacketaLogSubor", True, True, True, "txt", "")
+            Using myFileLogger As EcoSun.Data.IFileLogger = Logger.GetLogger(AplData, "PacketaLogSubor", True, True, True, "txt", "")
                 Dim aplWin As AplikaciaWinEcoSun = AplData.odkazAplikaciaWin
 
                 'naplním zoznam stiahnutých dokladov na ktoré majú byť maily aktuálne odoslané

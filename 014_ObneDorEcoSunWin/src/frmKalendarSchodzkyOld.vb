@@ -263,7 +263,7 @@ Public Class frmKalendarSchodzkyOld
 
         ' In this mode an existing task with ZakazanySave is not opened at all. Handled stops the
         ' scheduler from showing its own form.
-        If Fw.Data.AplikaciaData.GetAplikaciaData(Me.calendarUOW).SpolocneAppData.Cyreza Then
+        If Me.calendarUOW.AplikaciaDataEcoSun.SpolocneAppData.Cyreza Then
             If lparam.EditMod = Fw.Win.EditMod.Update Then
                 If AppForm.EditObject.ZakazanySave Then
                     e.Handled = True

@@ -51,7 +51,7 @@ Public Class uPanelGridTypDokladu
 
     Public Sub ZvyraznitNeplatneTypy()
         ' The outer Format gets no arguments, so the expression text passes through it unchanged.
-        Dim sCond As String = String.Format(String.Format("[{0}]=True", tDokladTyp_.Neplatny), New Object(-1) {})
+        Dim sCond As String = String.Format(String.Format("[{0}]=True", NameOf(tDokladTyp.Neplatny)), New Object(-1) {})
         ' SetRowStyle can run repeatedly; without this check every call would add another
         ' identical strikeout condition to the grid view.
         If Me.UzJeConditionExpresion(sCond) Then Exit Sub
@@ -100,7 +100,7 @@ Public Class uPanelGridTypDokladu
             If check Then
                 Me.CriteriaVyber = Nothing
             Else
-                Me.CriteriaVyber = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}=?", tDokladTyp_.Neplatny), False)
+                Me.CriteriaVyber = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tDokladTyp.Neplatny)), False)
             End If
             ' CriteriaOperator.And skips Nothing operands, so with the box checked and the setting
             ' off the filter stays Nothing and every row shows.

@@ -208,6 +208,8 @@ Public Enum TypExcelImportu
     XlsImportParametrovKariet = 360         ' Fenrevel_KartyPrarametre                26/11/2025
     XlsImportParametrovKarietTormero = 361    ' Fenrevel_KartyPrarametreMnk
     XlsImportPenaznyDennikPol = 400         ' =>  085000
+    ' No import type chosen (014 EditImportXLS2, ImportExcel.2; another version's name).
+    Nedefinovany = 401
 End Enum
 
 #End Region

@@ -17,4 +17,6 @@ Public Enum eFunkciaMostika
     FenrevelPrehladOdbytu = 34
     ''' <summary>Fenrevel: purchase overview (side overview 35).</summary>
     FenrevelPrehladNakupu = 35
+    ''' <summary>Fenrevel: the discounts of an organization (MostikParams.ParentObject; read only in Zobraz mode), case 3 of the bridge (ShowGridKartaSkupina).</summary>
+    OrganizaciaZlavy = 3
 End Enum

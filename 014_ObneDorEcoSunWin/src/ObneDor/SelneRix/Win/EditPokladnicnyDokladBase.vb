@@ -179,7 +179,7 @@ Public Class EditPokladnicnyDokladBase
         Me.BindingContext(EditCollection).EndCurrentEdit()
 
         If Not CM Then  'Standardny doklad
-            SpolFun.BindXpoLookup(pBLookUpEditDphSadzba, NameOf(tPokladnicnyDokladPol.Percento), New XPCollectionSun(EditUnitOfWork, GetType(tDphSadzba)), "DphSadzba!", {NameOf(tDphSadzba.Percento), tDphSadzba.Fields.TypDph.PropertyName},
+            SpolFun.BindXpoLookup(pBLookUpEditDphSadzba, NameOf(tDphSadzba.Percento), New XPCollectionSun(EditUnitOfWork, GetType(tDphSadzba)), "DphSadzba!", {NameOf(tDphSadzba.Percento), tDphSadzba.Fields.TypDph.PropertyName},
                                   BindingColPol, 0)
 
             pBLookUpEditDphSadzba.init(EditUnitOfWork, Nothing, pBDateEditDatum, BindingColPol, EditObjectPol, NameOf(tPokladnicnyDokladPol.DphPlnenie),
@@ -280,7 +280,7 @@ Public Class EditPokladnicnyDokladBase
         pBLookUpEditXpcZakazka.VypniEditTlacitka = True
 
         SpolFun.BindXpoTextEdit(pBTextEditPoznamka, NameOf(tPokladnicnyDokladPol.Poznamka), BindingColPol, EditObjectPol, False)
-        pBTextEditPoznamka.SetParams(GetType(tKartaNeskladova), NameOf(tKartaNeskladova.Katalog) & "." & tKatalogBase.Fields.Nazov.PropertyName, Nothing)
+        pBTextEditPoznamka.SetParams(GetType(tKartaNeskladova), NameOf(tKartaNeskladova.Katalog) & "." & NameOf(tKatalog.Nazov), Nothing)
 
         SpolFun.BindXpoTextEdit(pBTextEditKomu, NameOf(tPokladnicnyDokladPol.Komu), BindingColPol, EditObjectPol, False)
         pBTextEditKomu.Properties.Buttons(0).ToolTip = "Výber z osôb vybranej organizácie"
