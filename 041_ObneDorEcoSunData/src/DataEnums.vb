@@ -55,6 +55,8 @@ Public Enum eDennikAgenda 'tabuľka CMax.EK_Dennik POLE ID_Agenda
     <Description("OASIS")> OASIS = 10
     <Description("PAM")> PAM = 11
     <Description("Majetok")> Majetok = 12
+    ' Names another version of the program uses (014 r5f callers).
+    Uctovny = UctovnaDavka
 End Enum
 
 #Region "VTZ"
@@ -211,6 +213,8 @@ Public Enum TypExcelImportu
     TypizaciaSkoleni = 420
     ' r5c: import of unclassified UTZ equipment (ImportExcelVTZ, 014)
     NezaradeneUTZ = 410
+    ' No import type chosen (014 EditImportXLS2, ImportExcel.2; another version's name).
+    Nedefinovany = 401
 End Enum
 
 #End Region

@@ -180,6 +180,8 @@ End Enum
 Public Enum EnumTypMailingu
     Štandard = 0
     Registračné = 1
+    ' Names another version of the program uses (014 r5f callers).
+    Newsletter = Štandard
 End Enum
 
 Public Enum EnumStavMailingu
@@ -187,6 +189,8 @@ Public Enum EnumStavMailingu
     Odoslané = 1
     Chyba = 2
     Koncept = 3
+    ' Names another version of the program uses (014 r5f callers).
+    PrazdnyStav = 4
 End Enum
 
 Public Enum EnumTypReviznejSpravy
@@ -532,6 +536,8 @@ Public Enum EnumTypPartnera
     <ObneDor.Fw.Data.DescriptionEN("Source")> <System.ComponentModel.Description("Zdroj")> Zdroj = 110
     ' Members another version's 014 screens name (round 5, r5a); values follow the last member.
     <System.ComponentModel.Browsable(False)> Suseda = 120
+    ' Names another version of the program uses (014 r5f callers).
+    BytovyDom = 101
 End Enum
 
 Public Enum EnumTypViazaciehoProstriedku

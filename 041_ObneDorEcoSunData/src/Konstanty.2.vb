@@ -463,6 +463,8 @@ Public Enum eTypLicencieFENREVEL
     Individuálna
     ' Set by 014's ZaciatokEcoSun.NastavLicenciePodlaAplikacii for a hosted firm (r5d).
     LightHosted = 10
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieMELVAVEL
@@ -479,6 +481,8 @@ Public Enum eTypLicenciePU
     Individuálna
     ' Set by 014's ZaciatokEcoSun.NastavLicenciePodlaAplikacii for a hosted firm (r5d).
     LightHosted = 10
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieVTZ
@@ -486,6 +490,8 @@ Public Enum eTypLicencieVTZ
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieUTZ
@@ -493,6 +499,8 @@ Public Enum eTypLicencieUTZ
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieCMMS
@@ -500,6 +508,8 @@ Public Enum eTypLicencieCMMS
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicenciePam
@@ -511,6 +521,10 @@ Public Enum eTypLicenciePam
     LightHosted = 10
     M = 11
     N = 12
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
+    Predajna = 5
+    Wifi = 6
 End Enum
 
 Public Enum eTypLicencieJU
@@ -520,6 +534,8 @@ Public Enum eTypLicencieJU
     Individuálna
     ' Set by 014's ZaciatokEcoSun.NastavLicenciePodlaAplikacii for a hosted firm (r5d).
     LightHosted = 10
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieEsw
@@ -535,6 +551,8 @@ Public Enum eTypLicencieCRM
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicenciePRO
@@ -542,6 +560,8 @@ Public Enum eTypLicenciePRO
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieSHOP
@@ -551,6 +571,8 @@ Public Enum eTypLicencieSHOP
     Individuálna
     ' Set by 014's ZaciatokEcoSun.NastavLicenciePodlaAplikacii for a hosted firm (r5d).
     LightHosted = 10
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieESC
@@ -558,6 +580,8 @@ Public Enum eTypLicencieESC
     Standard = 1
     Premium = 2
     Individuálna
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 Public Enum eTypLicencieBI
@@ -569,6 +593,8 @@ Public Enum eTypLicencieBI
     Premium = 2
     <ObneDor.Fw.Data.DescriptionEn("Individual")>
     Individuálna = 3
+    ' Names another version of the program uses (014 r5f callers).
+    Bez_Licencie = 4
 End Enum
 
 
@@ -632,6 +658,8 @@ Public Enum eTypPripadu
     Udrzba = 25
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Vedľajšie náklady")> <ObneDor.Fw.Data.DescriptionEn("Incidental costs")>
     VedlajsieNaklady = 26
+    ' Names another version of the program uses (014 r5f callers).
+    Varianta = 8
 End Enum
 
 
@@ -826,6 +854,9 @@ Public Enum eTypUdrzby
     Neplánovaná = 1
     <ObneDor.Fw.Data.DescriptionEn("Predictive")>
     Prediktívna = 2
+    ' Names another version of the program uses (014 r5f callers).
+    Poziadavka = 3
+    Nepovolena = 4
 End Enum
 
 Public Enum eTypAkcie
@@ -978,6 +1009,9 @@ Public Enum eTypRegMailing
     Null = 0
     Registrované = 1
     Potvrdenie = 2
+    ' Names another version of the program uses (014 r5f callers).
+    RegZozmiény = 3
+    RegNovy = 4
 End Enum
 
 Public Enum eTypUpomienky

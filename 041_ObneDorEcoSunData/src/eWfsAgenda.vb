@@ -40,4 +40,9 @@ Public Enum eWfsAgenda
     <Description("Doklady - objednávky")> DoklObjednavka = 1011
     <Description("Doklady - zmluvy")> DoklZmluva = 1012
     <Description("Cestný príkaz")> TypODCestnyPrikaz = 1013
+    ' Names another version of the program uses (014 r5f callers).
+    DevBug = 1000
+    BugTest = 1001
+    Test = 1002
+    ZazamnanieOSebe = 1003
 End Enum

@@ -19,4 +19,7 @@ Public Enum eWfsStav
     Zablokovany = Pozdržané
     Uzatvoreny = Ukončené
     Anulovany = 5
+    ' Names another version of the program uses (014 r5f callers).
+    Schvaluje = Prebieha
+    PripravenyNaSchvalenie = 5
 End Enum

@@ -19,4 +19,6 @@ Public Enum eWfsStavOverenia
     ' r5c: names GridWfsPrebiehajuce and TBGScanWatcher (014) use
     Neoverovany = Nezahájené
     PripravenyNaDalsieSpracovanie = 4
+    ' Names another version of the program uses (014 r5f callers).
+    PripravenyNaSchvalenie = Schvalovanie
 End Enum
