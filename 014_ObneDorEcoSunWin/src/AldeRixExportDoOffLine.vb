@@ -353,7 +353,7 @@ Public Class AldeRixExportDoOffline : Implements IDisposable
     return_VratNoveCielAppData.ROT.AppRok = VratKlonAppRok(Me.ZdrojAppData)
     return_VratNoveCielAppData.ROT.Obdobie = Me.ZdrojAppData.ROT.Obdobie
 
-    return_VratNoveCielAppData.NastavDefaultDataLayerPreDP(ConnectionSun.DajConnectionString(pDatoveProstredie))
+    return_VratNoveCielAppData.NastavDefaultDataLayerPreDP(ConnectionSun.DajConnectionString(pDatoveProstredie), DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)
 
     return_VratNoveCielAppData.SpolocneAppData.ConnectStringSun = ObneDor.Fw.Data.ConnectionSun.DajConnectionString(pDatoveProstredie)
     return_VratNoveCielAppData.AktualneDatoveProstredie = pDatoveProstredie
@@ -457,7 +457,7 @@ Public Class AldeRixExportDoOffline : Implements IDisposable
     Dim konverzie As KonverzieEcosun
 
     ' The conversion is requested explicitly before each run.
-    Me.CielAppData.SpolocneAppData.VyziadanaKonverzia = eVyziadanaKonverzia.Ano
+    Me.CielAppData.SpolocneAppData.VyziadanaKonverzia = eKonverzne.Konverzia
 
     konverzie = New KonverzieEcosun(Me.CielAppData, pCoKonvertovat)
 
@@ -714,7 +714,7 @@ Public Class AldeRixExportDoOffline : Implements IDisposable
     Subory.AdresarKontrolaVytvor(Me.CielAdresar.FullName)
 
     sdp = New SpravaDatovehoProstredia(New AplikaciaDataEcosun(eAplikaciaTyp.Ziadna, New SpolocneAppDataEcoSun))
-    cielDatabaza = sdp.UowDP.FindObject(Of tDatoveProstredie)(CriteriaOperator.Parse(String.Format("{0} = ?", NameOf(tDatoveProstredieBase.Nazov)), pProstredieNazov))
+    cielDatabaza = sdp.UowDP.FindObject(Of tDatoveProstredie)(CriteriaOperator.Parse(String.Format("{0} = ?", NameOf(tDatoveProstredie.Nazov)), pProstredieNazov))
 
     If cielDatabaza Is Nothing Then
       Vystraha(My.Resources.Pro_AldeRixExportDoOffline_NieJeMozneNajstZadanePripojenieKCielovemuDatovemuProstrediu)

@@ -17,7 +17,7 @@ Partial Class EditBiPrehlad
     Friend WithEvents UPanelGridStlpce1 As uPanelGridStlpce
     Friend WithEvents BTextEditExcelSubor As bButtonEdit
     Friend WithEvents BLayoutControlItem3 As bLayoutControlItem
-    Friend WithEvents FilterEditorControl1 As DevExpress.XtraFilterEditor.FilterEditorControl
+    Friend WithEvents FilterEditorControl1 As DevExpress.XtraEditors.FilterEditorControl
     Friend WithEvents BTabbedGroup1 As bTabbedGroup
     Friend WithEvents grpFilter As bLayoutControlGroup
     Friend WithEvents BLayoutControlItem5 As bLayoutControlItem

@@ -108,7 +108,7 @@ Partial Public Class EditBiPrehlad
         BindCheckedComboBox(BCheckedComboBoxPristup, DataSpolFun.XpColPlatniUzivatelia(EditUnitOfWork, Nothing), "LoginMeno", "Oid", "UzivateliaPristup")
         ' Typ is read only after the preset is applied. A combined preview report edits its
         ' sub-reports in a child grid and skips the column, yearly, preview and filter setup.
-        If EditObjectBiPrehlad.Typ = EnumTypyPrehlady.ZdruzenaTabulkaPreview Then
+        If EditObjectBiPrehlad.Typ = eBiPrehladTyp.Zdruzeny Then
             UPanelGridZdruzene.InitAsChildEdit(EditObject, "Prehlady", Nothing, AplikaciaWin, True, Nothing, True)
         Else
             InitStlpceHelper()

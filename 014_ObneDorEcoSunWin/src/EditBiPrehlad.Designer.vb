@@ -42,7 +42,7 @@ Partial Class EditBiPrehlad
         Me.btnNahlad = New ObneDor.Fw.Win.bSimpleButton()
         Me.GridControlNahlad = New ObneDor.Fw.Win.bGridControl()
         Me.BGridView1 = New ObneDor.Fw.Win.bGridView()
-        Me.FilterEditorControl1 = New DevExpress.XtraFilterEditor.FilterEditorControl()
+        Me.FilterEditorControl1 = New DevExpress.XtraEditors.FilterEditorControl()
         Me.UPanelGridStlpce1 = New ObneDor.Fw.Win.uPanelGridStlpce()
         Me.BTextEditNazov = New ObneDor.Fw.Win.bTextEdit()
         Me.BCalcEditCislo = New ObneDor.Fw.Win.bCalcEdit()

@@ -230,7 +230,7 @@ Partial Public Class EditDph
             BeginInvoke(New InvokeDelegate(AddressOf PrepocitajZaklad))
             ' The zero-exemption rate hides the DPH and total fields and their CM versions. Their
             ' layout items still take space.
-            If CType(BLookUpEditDphSadzba.EditValue, tDphSadzba).TypDph = eTypDph.DphVynimkaNulova Then
+            If CType(BLookUpEditDphSadzba.EditValue, tDphSadzba).TypDph = eDphTyp.Nulová Then
 
                 ZobrazPropertyDokladu(False)
             Else
@@ -287,7 +287,7 @@ Partial Public Class EditDph
             ' is zero. Dph may be negative. Without a rate nothing is derived.
             If EditObjectDPH.ZakladVykaz = 0 And EditObjectDPH.Zaklad = 0 And EditObjectDPH.Dph <> 0 And EditObjectDPH.Celkom = 0 Then
                 If Not EditObjectDPH.DphSadzba Is Nothing Then
-                    EditObjectDPH.Zaklad = DajZakladZDPH(EditObjectDPH.Dph, EditObjectDPH.DphSadzba.Percento)
+                    EditObjectDPH.Zaklad = DatoveFunkcieEcosun.DajZakladZDPH(EditObjectDPH.Dph, EditObjectDPH.DphSadzba.Percento)
                     ' Celkom is the derived base plus the tax, for example 100.00 + 20.00 =
                     ' 120.00. The report and KV fields then take the same values.
                     EditObjectDPH.Celkom = EditObjectDPH.Zaklad + EditObjectDPH.Dph

@@ -254,7 +254,7 @@ Public Class EmailForm
         ldxrich.Dispose()
         ' The body is always sent as HTML by direct SMTP, whatever format the message was loaded
         ' in.
-        Dim vraty = MailyEcoSun.Posli(mailKu, mailKo, mailSk, otEmail.Predmet, htmlhtm, Fw.Base.eMailyFormatTela.Html, Fw.Base.eMailySposobOdoslania.SmtpDirectSend, otEmail.zoznampriloh)
+        Dim vraty = MailyEcoSun.PosliVratVysledok(mailKu, mailKo, mailSk, otEmail.Predmet, htmlhtm, Fw.Base.eMailyFormatTela.Html, Fw.Base.eMailySposobOdoslania.SmtpDirectSend, otEmail.zoznampriloh)
         ' Item2 carries the failure text shown after the general message.
         If Not vraty.Item1 Then Fw.Win.Info.Vystraha(New String() {My.Resources.Pro_EmailForm_EmailNieJeMozneOdoslat, vraty.Item2})
         Return vraty.Item1

@@ -15,7 +15,7 @@ Public Class FormRALRAREXExportReportSpravcuHTML
             ' No value gives an empty list, which disables the send button.
             If Fw.Data.DataSpolFun.MaHodnotu(BMemoEditAdresy.EditValue) = False Then Return New List(Of String)
 
-            Return Fw.Base.Retazce.VratLenSpravneEmaily(BMemoEditAdresy.EditValue.ToString.Split({","c, ";"c}, StringSplitOptions.RemoveEmptyEntries).ToList)
+            Return Fw.Base.Retazce.VratLenSpravneEmaily(BMemoEditAdresy.EditValue.ToString.Split({","c, ";"c}, StringSplitOptions.RemoveEmptyEntries).ToList).ToList
         End Get
     End Property
 

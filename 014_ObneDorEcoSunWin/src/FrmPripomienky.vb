@@ -262,7 +262,7 @@ Public Class PripomienkySkoleniaVtz
 		Dim PocetTT = 0
 		' PlanAktivita.Nazov is compared by exact value with the constant, so a renamed
 		' activity no longer matches.
-		xpcPripomienkySkolenia = New XPCollectionSun(Of tUloha)(uowPripomienkySkolenia, CriteriaOperator.Parse("[Vtz] = 1 and [Dokoncene] = ? and [Zodpovedny.Oid] = ? and [JePripomienka] = ? and [PripomienkaTermin] <= ? and [PlanAktivita.Nazov] = ?", False, InstanciaSkolenia.AppWin.AplikaciaData.AktualnyUzivatel.Oid, True, Now, Konstanty.STR_TypUlohySkolenieVtz))
+		xpcPripomienkySkolenia = New XPCollectionSun(Of tUloha)(uowPripomienkySkolenia, CriteriaOperator.Parse("[Vtz] = 1 and [Dokoncene] = ? and [Zodpovedny.Oid] = ? and [JePripomienka] = ? and [PripomienkaTermin] <= ? and [PlanAktivita.Nazov] = ?", False, InstanciaSkolenia.AppWin.AplikaciaData.AktualnyUzivatel.Oid, True, Now, EcoSun.Data.Konstanty.STR_TypUlohySkolenieVtz))
 		If xpcPripomienkySkolenia IsNot Nothing AndAlso xpcPripomienkySkolenia.Count > 0 Then
 			sc.Add(New SortProperty(tUloha.Fields.Termin.PropertyName, DevExpress.Xpo.DB.SortingDirection.Ascending))
 			xpcPripomienkySkolenia.Sorting = sc
@@ -366,7 +366,7 @@ Public Class PripomienkyPrehliadkyVtz
 		Dim PocetTT = 0
 		' The only difference from the training query is the constant compared with
 		' PlanAktivita.Nazov.
-		xpcPripomienkyPrehliadky = New XPCollectionSun(Of tUloha)(uowPripomienkyPrehliadky, CriteriaOperator.Parse("[Vtz] = 1 and [Dokoncene] = ? and [Zodpovedny.Oid] = ? and [JePripomienka] = ? and [PripomienkaTermin] <= ? and [PlanAktivita.Nazov] = ?", False, InstanciaPrehliadky.AppWin.AplikaciaData.AktualnyUzivatel.Oid, True, Now, Konstanty.STR_TypUlohyPrehliadkyVtz))
+		xpcPripomienkyPrehliadky = New XPCollectionSun(Of tUloha)(uowPripomienkyPrehliadky, CriteriaOperator.Parse("[Vtz] = 1 and [Dokoncene] = ? and [Zodpovedny.Oid] = ? and [JePripomienka] = ? and [PripomienkaTermin] <= ? and [PlanAktivita.Nazov] = ?", False, InstanciaPrehliadky.AppWin.AplikaciaData.AktualnyUzivatel.Oid, True, Now, EcoSun.Data.Konstanty.STR_TypUlohyPrehliadkyVtz))
 		If xpcPripomienkyPrehliadky IsNot Nothing AndAlso xpcPripomienkyPrehliadky.Count > 0 Then
 			sc.Add(New SortProperty(tUloha.Fields.Termin.PropertyName, DevExpress.Xpo.DB.SortingDirection.Ascending))
 			xpcPripomienkyPrehliadky.Sorting = sc

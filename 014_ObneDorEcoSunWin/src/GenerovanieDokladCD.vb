@@ -26,7 +26,7 @@ Public Class GenerovanieDokladCD
         Dim metadata As XPClassInfo = Uow.GetClassInfo(EditDoklad.GetType)
         Dim Text1 As String = String.Empty
         Dim Text2 As String = String.Empty
-        SpravaDefaultDatabazy.GetLanguage(metadata.GetMember(Stlpec), Text1, Text2, Me.AplikaciaData, eTypJazyka.Anglicky, AplikaciaBase.GetSunCulture(eTypJazyka.Anglicky))
+        SpravaDefaultDatabazy.GetLanguage(metadata.GetMember(Stlpec), Text1, Text2, Me.AplikaciaData, eTypJazyka.Anglicky, AplikaciaBase.GetSunCulture(eTypJazyka.Anglicky, 1))
         Return Text1.Trim
     End Function
 #End Region

@@ -53,7 +53,7 @@ Partial Class GridCisla
         Me.uPanelGridCislo1.filteringUIContext = Nothing
         Me.uPanelGridCislo1.FormatColumnsDict = Nothing
         Me.uPanelGridCislo1.GridID = Nothing
-        Me.uPanelGridCislo1.GridStatusBar = ObneDor.Fw.Win.bPanelStatusGrid.Grid
+        Me.uPanelGridCislo1.GridStatusBar = DevExpress.XtraEditors.StatusBarMode.underGrid
         Me.uPanelGridCislo1.IsLinqDatasource = False
         Me.uPanelGridCislo1.jePrezeraciMod = False
         Me.uPanelGridCislo1.LinqIFSource = Nothing

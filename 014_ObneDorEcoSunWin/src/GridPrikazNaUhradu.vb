@@ -104,7 +104,7 @@ Public Class GridPrikazNaUhradu
             ltSaldoParamPrikazNaUhr = New tSaldoParamPrikazNaUhr(HlavnyUnitOfWork)
             ' The user is taken from HlavnyUnitOfWork so that the reference and the new record
             ' live in the same session.
-            ltSaldoParamPrikazNaUhr.Uzivatel = Me.AplikaciaWin.AplikaciaData.get_AktualnyUzivatelFromUnit(HlavnyUnitOfWork)
+            ltSaldoParamPrikazNaUhr.Uzivatel = Me.AplikaciaWin.AplikaciaData.AktualnyUzivatelFromUnit(HlavnyUnitOfWork)
             ltSaldoParamPrikazNaUhr.DoplnPrednastaveneHodnoty()
             pomMainCollection.Add(ltSaldoParamPrikazNaUhr)
 
@@ -202,7 +202,7 @@ Public Class GridPrikazNaUhradu
         If CType(AplikaciaData, AplikaciaDataEcosun).SpolocneAppDataEcoSun.GarneLin Then
             lCriteriaParagon = New NotOperator(CriteriaOperator.And(
                 New BinaryOperator("Agenda", -6, BinaryOperatorType.Equal),
-                New FunctionOperator(FunctionOperatorType.Contains, New OperandProperty("Tabulka"), "Paragon")
+                New FunctionOperator(FunctionOperatorType.Contains, New OperandProperty("Tabulka"), New OperandValue("Paragon"))
             ))
         End If
         ' An And with a Nothing operand leaves the other operand unchanged, so without GarneLin no
@@ -614,7 +614,7 @@ Public Class GridPrikazNaUhradu
 
         ' Nastav SchvalenaFD z Doklad.Schvalenie
         Dim lDoklad = lprikNaUhr.Saldo.Doklad
-        If lDoklad.Schvalenie = eWfsStavZaznamu.Schválené Then
+        If lDoklad.StavSchvalenia = eWfsStavZaznamu.Schválené Then
             lprikNaUhr.SchvalenaFD = True
         End If
 
@@ -626,7 +626,7 @@ Public Class GridPrikazNaUhradu
                 lprikNaUhr.SchvalenaOBJV = True
 
                 For Each polozkaOP As tDokladOPF2FS In lDokladPE.Objednavky
-                    If Not (polozkaOP.Objednavka.Schvalenie = eWfsStavZaznamu.Schválené) Then
+                    If Not (polozkaOP.Objednavka.StavSchvalenia = eWfsStavZaznamu.Schválené) Then
                         lprikNaUhr.SchvalenaOBJV = False
                         Exit For
                     End If

@@ -290,9 +290,9 @@ Public Class GridPripad
             If .Pravnik Or .Welnedor Then
 
                 ' Only Pravnik and Welnedor rename the sub-case tab and the form title.
-                tabPodPripady.Text = AplikaciaData.DajTextPravnik(tabPodPripady.Text, MLString.ml_string(2225, "Pod.Spisy"))
+                tabPodPripady.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(tabPodPripady.Text, MLString.ml_string(2225, "Pod.Spisy"))
 
-                Me.Text = AplikaciaData.DajTextPravnik(Me.Text, Konstanty.STR_Spisy)
+                Me.Text = CType(AplikaciaData, AplikaciaDataEcosun).DajTextPravnik(Me.Text, EcoSun.Data.Konstanty.STR_Spisy)
 
             End If
 

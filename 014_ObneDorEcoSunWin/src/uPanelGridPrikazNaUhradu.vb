@@ -298,7 +298,7 @@ Public Class uPanelGridPrikazNaUhradu
                     Else
                         ' Approval is enforced only when the document has an approval state. A
                         ' missing document or missing state passes.
-                        If Me.SaldoPrikaz.Saldo?.Doklad?.Schvalenie IsNot Nothing AndAlso Me.SaldoPrikaz.Saldo?.Doklad?.Schvalenie <> EcoSun.Data.eWfsStavZaznamu.Schválené Then
+                        If Me.SaldoPrikaz.Saldo?.Doklad?.StavSchvalenia IsNot Nothing AndAlso Me.SaldoPrikaz.Saldo?.Doklad?.StavSchvalenia <> EcoSun.Data.eWfsStavZaznamu.Schválené Then
                             Info.Vystraha("Doklad nie je schválený!")
                             Return False
                         End If

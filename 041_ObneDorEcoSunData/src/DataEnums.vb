@@ -527,6 +527,14 @@ Public Enum eBiPrehladTyp 'BI_PrehladyHlavicka POLE TypPrehladu, 000160
     <Description("PAM9 - Dochádzka"), DescriptionEN("PAM9 - Attendance"), OrderByValue(1509)> Pam9 = 1509
     <Description("Vlastný prehľad"), DescriptionEN("Custom overview"), OrderByValue(9998)> User = 1000
     <Description("Združený prehľad"), DescriptionEN("Combined overview"), OrderByValue(9999)> Zdruzeny = 999
+    ' Added for 014 (NovyBiPrehlad, EditBiPrehlad): the types the new-overview dialog offers and the other version's overview names.
+    <Description("Koty"), OrderByValue(1510)> Koty = 1510
+    <Description("Žiadny"), DescriptionEN("None"), OrderByValue(1511)> Ziadny = 1511
+    <Description("Definované kritérium"), DescriptionEN("Defined criterion"), OrderByValue(1512)> DefinovaneKriterium = 1512
+    <Description("FENREVELRocne"), OrderByValue(1513)> FENREVELRocne = 1513
+    <Description("OASJFVpVp"), OrderByValue(1514)> OASJFVpVp = 1514
+    <Description("OASJFVpPv"), OrderByValue(1515)> OASJFVpPv = 1515
+    <Description("PlanYerazdrCrHpCzk"), OrderByValue(1516)> PlanYerazdrCrHpCzk = 1516
 End Enum
 
 Public Enum eCalririoLabelFormat 'sdsCalririoLabels su dve tlače rôznej veľkosti

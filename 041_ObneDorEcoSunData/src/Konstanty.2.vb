@@ -421,6 +421,13 @@ Public Enum eTypNorritec
     PredfaktúryPohľadávky = 2
     <System.ComponentModel.Description("Záväzky z predfaktúr")>
     PredfaktúryZáväzky = -2
+    ' Added for 014 (EditSaldoManual: the item type that follows from the agenda); the sign gives the side as above.
+    <System.ComponentModel.Description("Dodávateľské")>
+    Dodavatelka = -3
+    <System.ComponentModel.Description("Vydaná vystavená")>
+    VydanaVystavena = 4
+    <System.ComponentModel.Description("Prijatá vystavená")>
+    PrijataVystavena = -4
 End Enum
 
 Public Enum eTypUctZavJednotka
@@ -590,6 +597,9 @@ Public Enum eTypPripadu
     Ponuka = 6
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Servis - školenie")> <ObneDor.Fw.Data.DescriptionEn("Service - training")>
     ServisSkoleni = 7
+    ' Added for 014 (GridPripad's project panel shows the case's activities).
+    <System.ComponentModel.Description("Aktivita")> <ObneDor.Fw.Data.DescriptionEn("Activity")>
+    Aktivita = 8
 End Enum
 
 
@@ -720,6 +730,8 @@ Public Enum eTypOdkialHbZapis
     Pam = 1
     Oasis = 2
     Ine = 3
+    ' Added for 014 (GridPrikazNaUhradu: an order header made for a group of the statement).
+    SkupinaVypis = 4
 End Enum
 
 Public Enum eTypStavuProjektu

@@ -26,4 +26,21 @@ Public Enum eSaldoAgenda
     InéPohľadávky = 6
     <Description("Iné záväzky")>
     InéZaväzky = -6
+    ' Added for 014 (EditSaldoManual's agenda list and its mapping to the item type); paired by sign as above.
+    <Description("Pohľadávka")>
+    Pohladavka = 7
+    <Description("Dodávateľská")>
+    Dodavatelka = -7
+    <Description("VystDoZvazCesta")>
+    VystDoZvazCesta = 8
+    <Description("PrijmutaDoZvazCesta")>
+    PrijmutaDoZvazCesta = -8
+    <Description("Vydaná vystavená")>
+    VydanaVystavena = 9
+    <Description("Prijatá vystavená")>
+    PrijataVystavena = -9
+    <Description("Sociálna poisťovňa")>
+    SocPoist = 10
+    <Description("Osoat")>
+    Osoat = -10
 End Enum

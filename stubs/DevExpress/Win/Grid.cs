@@ -401,7 +401,7 @@ namespace DevExpress.XtraGrid.Columns
         public GridColumn Clone2() { var c = new GridColumn(); c.Assign(this); return c; }
         public override string ToString() => GetCaption();
     }
-    public enum ColumnSortMode { Default, Value, DisplayText, Custom }
+    // ColumnSortMode: in DevExpress.XtraGrid (XtraTreeList/S7r5g/SortAndDrag.cs), where the code names it.
     public enum UnboundDataType2 { }
     public partial class ColumnFilterInfo
     {

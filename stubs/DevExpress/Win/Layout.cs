@@ -118,7 +118,9 @@ namespace DevExpress.XtraLayout
         internal void RaiseClick() => Click?.Invoke(this, EventArgs.Empty);
         internal void RaiseDoubleClick() => DoubleClick?.Invoke(this, EventArgs.Empty);
         internal void RaiseMouseDown(MouseEventArgs e) => MouseDown?.Invoke(this, e);
-        public LayoutControlGroup Parent { get; internal set; }
+        // Setting it moves the item into that group's Items (out of the former group's).
+        LayoutControlGroup parent;
+        public LayoutControlGroup Parent { get => parent; set { if (value == parent) return; var old = parent; parent = value; if (old != null && old.Items.Contains(this)) old.Items.Remove(this); if (value != null && !value.Items.Contains(this)) value.Items.Add(this); } }
         public LayoutControl Owner { get; internal set; }
         public virtual bool IsGroup => false;
         public virtual string TypeName => GetType().Name;

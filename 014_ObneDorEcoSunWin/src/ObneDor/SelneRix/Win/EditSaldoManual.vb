@@ -22,7 +22,7 @@ Partial Public Class EditSaldoManual
 
         ' Only this constructor sets the saldo bar colour, and it does so after Inicializuj, so
         ' this value wins over any colour set during initialisation.
-        BarBackgroundColor = Konstanty.BackColorSaldo
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorSaldo
     End Sub
     ''' <summary>
     ''' This constructor leaves DokladPol as Nothing, so Zdroj always falls back to the source of
