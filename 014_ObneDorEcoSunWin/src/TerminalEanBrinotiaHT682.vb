@@ -902,14 +902,14 @@ Public Class TerminalEanBrinotiaHT682
             End If
 
             ' Nastavenie dokladu oasshop
-            tDokladFenrevelShop(pDoklad).CenyNaKarte.ZaDatum = Now.Date
-            tDokladFenrevelShop(pDoklad).CenyNaKarte.CenovaHladina = ADE.Nastavenia.Pocitac.BrinotiaCena
-            tDokladFenrevelShop(pDoklad).CenyNaKarte.CenaVypocet = pDoklad.DphVypocet
-            tDokladFenrevelShop(pDoklad).CenyNaKarte.SkladNeviazany = mSklad.Neviazany
+            CType(pDoklad, tDokladFenrevelShop).CenyNaKarte.ZaDatum = Now.Date
+            CType(pDoklad, tDokladFenrevelShop).CenyNaKarte.CenovaHladina = ADE.Nastavenia.Pocitac.BrinotiaCena
+            CType(pDoklad, tDokladFenrevelShop).CenyNaKarte.CenaVypocet = pDoklad.DphVypocet
+            CType(pDoklad, tDokladFenrevelShop).CenyNaKarte.SkladNeviazany = mSklad.Neviazany
 
             ' Pre vypocet hodnot
-            pDoklad.Uow.PomocnyObjekt = tDokladFenrevelShop(pDoklad).CenyNaKarte
-            tDokladFenrevelShop(pDoklad).CenyNaKarte.PripravPoliaPreCenuKarty(pDoklad.Uow)
+            pDoklad.Uow.PomocnyObjekt = CType(pDoklad, tDokladFenrevelShop).CenyNaKarte
+            CType(pDoklad, tDokladFenrevelShop).CenyNaKarte.PripravPoliaPreCenuKarty(pDoklad.Uow)
 
             ' Najdeme dalsiu MJ podla EAN
             mMjPV = mSkladKarta.Katalog.VsetkyMJ.
@@ -1104,7 +1104,7 @@ Public Class TerminalEanBrinotiaHT682
         For Each mPol1 As tPol In pDoklad.PolozkyBase
             ' Only items whose card is a variant detail are collected. Their parent's other
             ' variants are the ones checked below.
-            If mPol1.SkladKarta?.Katalog IsNot Nothing AndAlso mPol1.SkladKarta.Katalog.VariantTyp = tKatalog.eVariantTyp.Detail Then
+            If mPol1.SkladKarta?.Katalog IsNot Nothing AndAlso mPol1.SkladKarta.Katalog.VariantTyp = tKatalog.eVariantTyp.Variant Then
                 mIDs.Add(mPol1.SkladKarta.Oid)
             End If
         Next

@@ -126,7 +126,7 @@ Public Class TlacDoGriduEcoSunWin
                     ' items are skipped, and SelectMany returns their items instead of the
                     ' documents.
                     Dim polozky = New XPQuery(Of tDokladFS)(lUow).Where(Function(d) ids.Contains(d.Organizacia.Oid) AndAlso d.Tpoh = tpoh AndAlso
-                                  d.Datum.Date >= datOd AndAlso d.Datum.Date <= datDo AndAlso d.Polozky.Count > 0).SelectMany(Function(d) d.Polozky)
+                                  d.Datum.Date >= datOd AndAlso d.Datum.Date <= datDo AndAlso d.Polozky.Count > 0).SelectMany(Function(d) d.Polozky.Cast(Of tPolFS))
                     ' A Long compared with Nothing is compared with 0, so a zero number means no
                     ' lower bound. The same applies to the upper bound below.
                     If cisloDokladuOd <> Nothing Then
@@ -308,7 +308,7 @@ Public Class TlacDoGriduEcoSunWin
                                String.Format("{0}", NameOf(tTlacakKartaPohybyDLvsFA.Mnozstvo_FA)),
                                String.Format("{0}", NameOf(tTlacakKartaPohybyDLvsFA.CenaBezDph_FA)),
                                String.Format("{0}", NameOf(tTlacakKartaPohybyDLvsFA.CenaDph_FA)),
-                               String.Format("{0}.{1}.{2}", NameOf(tTlacakKartaPohybyDLvsFA.Karta), NameOf(tKarta.KartaSkupina), NameOf(tSkupina.Skupina)),
+                               String.Format("{0}.{1}.{2}", NameOf(tTlacakKartaPohybyDLvsFA.Karta), NameOf(tKarta.KartaSkupina), NameOf(tKartaSkupina.Skupina)),
                                String.Format("{0}.{1}.{2}", NameOf(tTlacakKartaPohybyDLvsFA.Karta), NameOf(tKarta.HS), NameOf(tHS.Cislo)),
                                String.Format("{0}", NameOf(tTlacakKartaPohybyDLvsFA.SpoluPriemCena)),
                                String.Format("{0}", NameOf(tTlacakKartaPohybyDLvsFA.MarzaObdobie))

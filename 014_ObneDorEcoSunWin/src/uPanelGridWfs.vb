@@ -304,7 +304,7 @@ Public Class uPanelGridWfs
         If Me.Wfs.Zdroj IsNot Nothing Then
             ' Opens the source record only when one is linked; with nothing focused the handler
             ' returns first.
-            Fw.Win.bMDIMain.MainForm.SpustEditOknoEditObj(Me.Wfs.Zdroj, , Me.Wfs.Zdroj.oAplikaciaData.odkazAplikaciaWin, , , , Nothing, "", , , , True)
+            Fw.Win.AplikaciaWin.MainForm.SpustEditOknoEditObj(Me.Wfs.Zdroj, , Me.Wfs.Zdroj.oAplikaciaData.odkazAplikaciaWin, , , , Nothing, "", , , , True)
         End If
 
     End Sub

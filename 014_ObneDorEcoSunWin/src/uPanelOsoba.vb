@@ -35,10 +35,10 @@ Public Class uPanelOsoba
         End Set
     End Property
     Private Sub NastavKomunikacneZoznamy()
-        Me.lkpTelefon.DataSource = _Osoba?.Mobily
+        Me.lkpTelefon.Properties.DataSource = _Osoba?.Mobily
         Me.lkpTelefon.ParentObject = _Osoba
 
-        Me.lkpMail.DataSource = _Osoba?.Maily
+        Me.lkpMail.Properties.DataSource = _Osoba?.Maily
         Me.lkpMail.ParentObject = _Osoba
         PanelCisla?.NastavKomunikacneZoznamy()
 

@@ -215,6 +215,9 @@ Public Enum eTypyHomeBank
 
     B30750000S = 330750000 'Mobil Banka
     B30750000P = 230750000 'Mobil Banka
+    ' Added for 014 (SpracovanieSuboruVyrobHB writes these two kinds' files in UTF-8); values above the others.
+    PSD_TATRA = 351250001
+    ESO_ESETE = 351250002
 End Enum
 
 ''' <summary>
@@ -994,6 +997,8 @@ Public Enum eTypMJ
     ObalOddeliteľný = 2
     <System.ComponentModel.Description("Obal neoddeliteľný")>
     ObalNeoddeliteľný = 3
+    ' Added for 014 (TerminalEanBrinotiaHT682 finds a further unit by its EAN).
+    Ean = 4
 End Enum
 
 Public Enum eTypMJPV
@@ -1066,4 +1071,17 @@ Public Enum eTpoh
     PPD = 700
     <System.ComponentModel.Description("VPD")>
     VPD = 710
+    ' Added for 014 (TlacDoGriduEcoSunWin, VyberAgendaHelper): the other version's movement kinds they filter by.
+    <System.ComponentModel.Description("Izs")>
+    Izs = 720
+    <System.ComponentModel.Description("Prij")>
+    Prij = 730
+    <System.ComponentModel.Description("Vstup")>
+    Vstup = 740
+    <System.ComponentModel.Description("Výstup")>
+    Vystup = 750
+    <System.ComponentModel.Description("Výrobné výdajky")>
+    VyrVydajky = 760
+    <System.ComponentModel.Description("Výrobné príjemky")>
+    VyrPrijemky = 770
 End Enum
