@@ -90,7 +90,7 @@ Public Class TlacVycisPravoListBox
 
         Dim lObjClassType As Type = EditCollection.GetObjectClassInfo.ClassType
         Dim rOidUzivatel As String = String.Empty
-        Dim pobocka As EcoSun.Data.tPobocka
+        Dim pobocka As EcoSun.Data.tPrevadzka
 
         Dim zostava As New DevExpress.XtraReports.UI.XtraReport()
         ' Builds an empty document so its Pages collection can take pages from the other reports.

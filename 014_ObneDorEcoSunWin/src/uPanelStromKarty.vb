@@ -769,9 +769,9 @@ Public Class uPanelStromKarty
 
                     Dim katalogy = (
                         From k In New XPQuery(Of tKatalog)(Uow)
-                        Where Not String.IsNullOrEmpty(k.StromKategoriiOid)
+                        Where Not String.IsNullOrEmpty(k.CheckedOid)
                         Select New DataKatalog With {
-                            .StromKategoriiOid = k.StromKategoriiOid,
+                            .StromKategoriiOid = k.CheckedOid,
                             .Cislo = k.Cislo,
                             .Nazov = k.Nazov
                         }

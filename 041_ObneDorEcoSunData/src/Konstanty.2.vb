@@ -600,9 +600,9 @@ Public Enum eTypPripadu
     Ponuka = 6
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Servis - školenie")> <ObneDor.Fw.Data.DescriptionEn("Service - training")>
     ServisSkoleni = 7
-    ' Added for 014 (GridPripad's project panel shows the case's activities).
+    ' Added for 014 (GridPripad's project panel shows the case's activities); 9, as r5f adds Varianta = 8.
     <System.ComponentModel.Description("Aktivita")> <ObneDor.Fw.Data.DescriptionEn("Activity")>
-    Aktivita = 8
+    Aktivita = 9
 End Enum
 
 

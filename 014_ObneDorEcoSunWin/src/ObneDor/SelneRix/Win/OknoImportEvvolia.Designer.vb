@@ -2,7 +2,7 @@ Imports ObneDor.EcoSun.Win
 Namespace Global.ObneDor.SelneRix.Win
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class OknoImportEvvolia
-    Inherits ObneDor.SelneRix.Win.bXtraFormSelneRix
+    Inherits ObneDor.EcoSun.Win.bXtraFormEcoSun
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

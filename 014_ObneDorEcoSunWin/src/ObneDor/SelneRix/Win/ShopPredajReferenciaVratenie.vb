@@ -13,7 +13,7 @@ Public Class ShopPredajReferenciaVratenie
     ''' used.
     ''' </summary>
     Private Function DajUctovnyRokPreDatum(ByVal datum As Date) As String
-        Dim vAppRok = AplikaciaDataSelneRix.ROTDict.RokPreDatum(datum)
+        Dim vAppRok = Me.AplikaciaDataEcoSun.ROTDict.RokPreDatum(datum)
         If vAppRok Is Nothing OrElse vAppRok.JeKalendarny Then Return datum.Year.ToString
         Return vAppRok.Rok
     End Function
@@ -160,7 +160,7 @@ Public Class ShopPredajReferenciaVratenie
     Private Sub NastavUidPodlaDatumuACisla()
         Dim vOk = False
         If ZobrazitInputNaCislo202ky AndAlso Datum <> Nothing AndAlso Cislo202ky <> 0 Then
-            Using vUow = UnitOfWorkSelneRix.DajUowRok(DajUctovnyRokPreDatum(Datum), AplikaciaDataSelneRix, False, "1")
+            Using vUow = UnitOfWorkSelneRix.DajUowRok(DajUctovnyRokPreDatum(Datum), Me.AplikaciaDataEcoSun, False, "1")
                 Dim vX As New XPQuery(Of tDokladVE)(vUow)
                 ' Comparing .Date ignores the time of day.
                 Dim vStorno = (From d As tDokladVE In vX
@@ -178,7 +178,7 @@ Public Class ShopPredajReferenciaVratenie
             End Using
         End If
         If Not vOk AndAlso Datum <> Nothing AndAlso Cislo <> 0 Then
-            Using vUow = UnitOfWorkSelneRix.DajUowRok(DajUctovnyRokPreDatum(Datum), AplikaciaDataSelneRix, False, "1")
+            Using vUow = UnitOfWorkSelneRix.DajUowRok(DajUctovnyRokPreDatum(Datum), Me.AplikaciaDataEcoSun, False, "1")
                 Dim vX As New XPQuery(Of tParagon)(vUow)
                 Dim vParagon = (From p As tParagon In vX
                                 Where p.Datum.Date = Me.Datum.Date AndAlso p.CisloDokladu = Me.Cislo).FirstOrDefault
@@ -190,11 +190,11 @@ Public Class ShopPredajReferenciaVratenie
                 End If
             End Using
             If Not vOk Then
-                Select Case AplikaciaDataSelneRix.Nastavenia.PocitacShop.FiscalTyp
+                Select Case Me.AplikaciaDataEcoSun.Nastavenia.PocitacShop.FiscalTyp
                     Case FiscalSelneRix.eTypFiscal.Taxis
                         ' Item2 is the UID. When Item3 is set, no warning is shown even if Item1
                         ' holds error text.
-                        Dim vTuple = FiscalSelneRix.TaxisNajdiUidBlockuVPriecinku(AplikaciaDataSelneRix, Datum, Cislo, True)
+                        Dim vTuple = FiscalSelneRix.TaxisNajdiUidBlockuVPriecinku(Me.AplikaciaDataEcoSun, Datum, Cislo, True)
                         If vTuple.Item2.IsNotEmpty Then
                             BTextEditUid.EditValue = vTuple.Item2
                         ElseIf vTuple.Item3 Then
