@@ -2,4 +2,6 @@
 ' STAV column (014 ImportESW; only 2 = retired is known there).
 Public Enum EnumStavEvidovanySW
     Faktura = -1 ' no STAV code for "invoiced" exists in this version's data: matches nothing, so the invoiced branch stays off
+    ' Added for 014 (ImportESW marks a program record taken over from the import as active; 014 names the enum eEvidovanySWStav).
+    Aktivny = 0
 End Enum
