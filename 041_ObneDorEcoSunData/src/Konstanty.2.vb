@@ -215,6 +215,9 @@ Public Enum eTypyHomeBank
 
     B30750000S = 330750000 'Mobil Banka
     B30750000P = 230750000 'Mobil Banka
+    ' Added for 014 (SpracovanieSuboruVyrobHB writes these two kinds' files in UTF-8); values above the others.
+    PSD_TATRA = 351250001
+    ESO_ESETE = 351250002
 End Enum
 
 ''' <summary>
@@ -423,6 +426,13 @@ Public Enum eTypNorritec
     PredfaktúryZáväzky = -2
     ' r5c: uPanelGridSaldoPol (014) names
     Zalohy = 3
+    ' Added for 014 (EditSaldoManual: the item type that follows from the agenda); the sign gives the side as above.
+    <System.ComponentModel.Description("Dodávateľské")>
+    Dodavatelka = -3
+    <System.ComponentModel.Description("Vydaná vystavená")>
+    VydanaVystavena = 4
+    <System.ComponentModel.Description("Prijatá vystavená")>
+    PrijataVystavena = -4
 End Enum
 
 Public Enum eTypUctZavJednotka
@@ -660,6 +670,9 @@ Public Enum eTypPripadu
     VedlajsieNaklady = 26
     ' Names another version of the program uses (014 r5f callers).
     Varianta = 8
+    ' Added for 014 (GridPripad's project panel shows the case's activities); 9, as r5f adds Varianta = 8.
+    <System.ComponentModel.Description("Aktivita")> <ObneDor.Fw.Data.DescriptionEn("Activity")>
+    Aktivita = 9
 End Enum
 
 
@@ -793,6 +806,8 @@ Public Enum eTypOdkialHbZapis
     Pam = 1
     Oasis = 2
     Ine = 3
+    ' Added for 014 (GridPrikazNaUhradu: an order header made for a group of the statement).
+    SkupinaVypis = 4
 End Enum
 
 Public Enum eTypStavuProjektu
@@ -1077,6 +1092,8 @@ Public Enum eTypMJ
     ObalOddeliteľný = 2
     <System.ComponentModel.Description("Obal neoddeliteľný")>
     ObalNeoddeliteľný = 3
+    ' Added for 014 (TerminalEanBrinotiaHT682 finds a further unit by its EAN).
+    Ean = 4
 End Enum
 
 Public Enum eTypMJPV
@@ -1155,4 +1172,17 @@ Public Enum eTpoh
     O = 820
     JO = 830
     ObjPrijata = 840
+    ' Added for 014 (TlacDoGriduEcoSunWin, VyberAgendaHelper): the other version's movement kinds they filter by.
+    <System.ComponentModel.Description("Izs")>
+    Izs = 720
+    <System.ComponentModel.Description("Prij")>
+    Prij = 730
+    <System.ComponentModel.Description("Vstup")>
+    Vstup = 740
+    <System.ComponentModel.Description("Výstup")>
+    Vystup = 750
+    <System.ComponentModel.Description("Výrobné výdajky")>
+    VyrVydajky = 760
+    <System.ComponentModel.Description("Výrobné príjemky")>
+    VyrPrijemky = 770
 End Enum
