@@ -655,19 +655,19 @@ Public Enum eTypPripadu
     ' Kinds of other versions' cases that 014's windows name (r5d): CrmCentrumZaldera (employees' tasks), EditProjekt.4 (legal files,
     ' Garmedex meetings and business trips), EditUloha.5/.7, EditUlohaN.5; not offered in pickers.
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Zamestnanec")> <ObneDor.Fw.Data.DescriptionEn("Employee")>
-    Zamestnanec = 20
+    Zamestnanec = 50
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Spis")> <ObneDor.Fw.Data.DescriptionEn("File")>
-    Spis = 21
+    Spis = 51
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Rokovanie")> <ObneDor.Fw.Data.DescriptionEn("Meeting")>
-    Rokovanie = 22
+    Rokovanie = 52
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Služobná cesta")> <ObneDor.Fw.Data.DescriptionEn("Business trip")>
-    SluzobnaCesta = 23
+    SluzobnaCesta = 53
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Likvidácia")> <ObneDor.Fw.Data.DescriptionEn("Claim settlement")>
-    Likvidacia = 24
+    Likvidacia = 54
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Údržba")> <ObneDor.Fw.Data.DescriptionEn("Maintenance")>
-    Udrzba = 25
+    Udrzba = 55
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Vedľajšie náklady")> <ObneDor.Fw.Data.DescriptionEn("Incidental costs")>
-    VedlajsieNaklady = 26
+    VedlajsieNaklady = 56
     ' Names another version of the program uses (014 r5f callers).
     Varianta = 8
     ' Added for 014 (GridPripad's project panel shows the case's activities); 9, as r5f adds Varianta = 8.

@@ -21,5 +21,5 @@ Public Enum eWfsStav
     Anulovany = 5
     ' Names another version of the program uses (014 r5f callers).
     Schvaluje = Prebieha
-    PripravenyNaSchvalenie = 5
+    PripravenyNaSchvalenie = 6
 End Enum
