@@ -45,7 +45,7 @@ Public Class MenuMELVAVEL
     End Sub
 
     Private Sub BarButtonItem11_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarMELVAVELVystupy.ItemClick
-        MainHlavneOknoEcoSun.AplikaciaWinEcoSun.VolajTlacak()
+        MainHlavneOknoEcoSun.AplikaciaWinEcoSun.VolajTlacak(Nothing, 0, Nothing, ObneDor.Fw.Base.eAplikaciaTyp.MELVAVEL)
     End Sub
 
 

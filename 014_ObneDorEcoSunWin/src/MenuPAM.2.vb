@@ -39,7 +39,7 @@ Partial Public Class MenuPAM
         ' nothing and shows no message. CType throws InvalidCastException if AplikaciaData is not
         ' an AplikaciaDataEcosun.
         If CType(MainHlavneOknoEcoSun.AplikaciaData, Data.AplikaciaDataEcosun).AktualnyUzivatel.Pristup("MzdoveVypocitane") = ePristup.Zapis Then
-            Dim Mosik As MostikPam = MostikyWinEcosun.Instance.MostikPam
+            Dim Mosik As MostikWinPam = MostikyWinEcosun.Instance.MostikPam
 
             Mosik.VolajVolbu(MainHlavneOknoEcoSun.AplikaciaWinEcoSun, 9, Nothing)
         End If
@@ -55,7 +55,7 @@ Partial Public Class MenuPAM
             ' The click arguments go in as VolaciObjekt, so option 11 receives e.Item and can tell
             ' the two items apart.
             Dim Parametre As MostikParams = New MostikParams With {.VolaciObjekt = e}
-            Dim Mosik As MostikPam = MostikyWinEcosun.Instance.MostikPam
+            Dim Mosik As MostikWinPam = MostikyWinEcosun.Instance.MostikPam
 
             Mosik.VolajVolbu(MainHlavneOknoEcoSun.AplikaciaWinEcoSun, 11, Parametre)
 

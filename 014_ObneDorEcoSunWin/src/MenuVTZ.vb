@@ -54,7 +54,7 @@ Public Class MenuVTZ
 
         Dim File = New ImportExcel(MainHlavneOknoEcoSun.AplikaciaDataEcoSun)
 
-        File.ImportXLS(TypExcelImportu.TE_Pracovnik)
+        File.ImportXLS(TypExcelImportu.XlsImportOsoby)
 
 
     End Sub
@@ -62,7 +62,7 @@ Public Class MenuVTZ
     Private Sub BarButtonItemImportOrganizacie_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
 
         Dim File = New ImportExcel(MainHlavneOknoEcoSun.AplikaciaDataEcoSun)
-        File.ImportXLS(TypExcelImportu.TE_Organizacie)
+        File.ImportXLS(TypExcelImportu.XlsImportOrganizacie)
 
 
     End Sub
@@ -71,7 +71,7 @@ Public Class MenuVTZ
 
         Dim File = New ImportExcel(MainHlavneOknoEcoSun.AplikaciaDataEcoSun)
 
-        File.ImportXLS(TypExcelImportu.TE_Users)
+        File.ImportXLS(TypExcelImportu.XlsImportUzivatelia)
 
 
     End Sub
@@ -80,7 +80,7 @@ Public Class MenuVTZ
 
         Dim File = New ImportExcel(MainHlavneOknoEcoSun.AplikaciaDataEcoSun)
 
-        File.ImportXLS(TypExcelImportu.TE_Zariadenia)
+        File.ImportXLS(TypExcelImportu.XlsImportZariadenia)
 
 
     End Sub

@@ -22,10 +22,10 @@ Public Class XMLGeneratorSEPA_0200
         ' Selects output by the order's home-banking type. 0 is the single-order report and 1 is
         ' the bulk PDF. Other types leave the fields unchanged.
         Select Case Me.oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.Typ_0200_001
+            Case eTypyHomeBank.B0200_01P
                 Me.InyTypReportu = 0
                 Me.oreportName = "PrikazNaUhradu_0200"
-            Case eTypyHomeBank.Typ_0200_002
+            Case eTypyHomeBank.B0200_02P
                 Me.InyTypReportu = 1
                 Me.PDFFileName = "VUBHromadnyPdf.pdf "
                 Me.FDFFileName = "VUBHromadnyPdf_data"

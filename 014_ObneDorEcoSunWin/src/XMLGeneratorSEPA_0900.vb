@@ -12,10 +12,10 @@ Public Class XMLGeneratorSEPA_0900
         ' Output follows the order's home-banking type. Type 001 prints the single-order report
         ' and type 002 fills the bulk PDF. Other types leave the fields unchanged.
         Select Case Me.oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.Typ_0900_001
+            Case eTypyHomeBank.B0900_01P
                 Me.InyTypReportu = 0
                 Me.oreportName = "PrikazNaUhradu_0900"
-            Case eTypyHomeBank.Typ_0900_002
+            Case eTypyHomeBank.B0900_02P
                 Me.InyTypReportu = 1
                 Me.PDFFileName = "SLSPHromadnyPdf.pdf "
                 Me.FDFFileName = "SLSPHromadnyPdf_data"

@@ -11,10 +11,10 @@ Public Class XMLGeneratorSEPA_1100
         ' The order's own home-banking type selects the output. 0 is the printed report and 1 is
         ' the bulk PDF form. Any unlisted type sets nothing.
         Select Case Me.oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.Typ_1100_001
+            Case eTypyHomeBank.B1100_01P
                 Me.InyTypReportu = 0
                 Me.oreportName = "PrikazNaUhradu_1100"
-            Case eTypyHomeBank.Typ_1100_002
+            Case eTypyHomeBank.B1100_02P
                 Me.InyTypReportu = 1
                 Me.PDFFileName = "TATRHromadnyPdf.pdf "
                 Me.FDFFileName = "TATRHromadnyPdf_data"

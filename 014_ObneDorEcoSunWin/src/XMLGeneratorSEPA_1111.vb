@@ -9,10 +9,10 @@ Public Class XMLGeneratorSEPA_1111
 
     Public Overrides Sub VyberReport(ByVal ltypHB As ObneDor.EcoSun.Data.tCisHomeBank)
         Select Case Me.oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.Typ_1111_001
+            Case eTypyHomeBank.B1111_01P
                 Me.InyTypReportu = 0
                 Me.oreportName = "PrikUhr_1111"
-            Case eTypyHomeBank.Typ_1111_002
+            Case eTypyHomeBank.B1111_02P
                 Me.InyTypReportu = 1
                 Me.PDFFileName = "UNCRHromadnyPdf.pdf "
                 Me.FDFFileName = "UNCRHromadnyPdf_data"

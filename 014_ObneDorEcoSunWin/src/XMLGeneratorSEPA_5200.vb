@@ -13,10 +13,10 @@ Public Class XMLGeneratorSEPA_5200
     ''' </summary>
     Public Overrides Sub VyberReport(ByVal ltypHB As ObneDor.EcoSun.Data.tCisHomeBank)
         Select Case Me.oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.Typ_5200_001
+            Case eTypyHomeBank.B5200_01P
                 Me.InyTypReportu = 0
                 Me.oreportName = "PrikazNaUhradu_5200"
-            Case eTypyHomeBank.Typ_5200_002
+            Case eTypyHomeBank.B5200_02P
                 Me.InyTypReportu = 1
                 Me.PDFFileName = "OTPHromadnyPdf.pdf "
                 Me.FDFFileName = "OTPHromadnyPdf_data"

@@ -13,7 +13,7 @@ Public Class XMLGeneratorSEPA_5600
     ''' </summary>
     Public Overrides Sub VyberReport(ByVal ltypHB As ObneDor.EcoSun.Data.tCisHomeBank)
         Select Case Me.oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.Typ_5600_001
+            Case eTypyHomeBank.B5600_01P
                 Me.InyTypReportu = 0
                 Me.oreportName = "PrikazNaUhradu_5600"
         End Select

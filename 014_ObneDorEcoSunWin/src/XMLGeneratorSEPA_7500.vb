@@ -13,10 +13,10 @@ Public Class XMLGeneratorSEPA_7500
     ''' </summary>
     Public Overrides Sub VyberReport(ByVal ltypHB As ObneDor.EcoSun.Data.tCisHomeBank)
         Select Case Me.oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.Typ_7500_001
+            Case eTypyHomeBank.B7500_01P
                 Me.InyTypReportu = 0
                 Me.oreportName = "PrikazNaUhradu_7500"
-            Case eTypyHomeBank.Typ_7500_002
+            Case eTypyHomeBank.B7500_02P
                 Me.InyTypReportu = 1
                 Me.PDFFileName = "CSOBHromadnyPdf.pdf "
                 Me.FDFFileName = "CSOBHromadnyPdf_data"

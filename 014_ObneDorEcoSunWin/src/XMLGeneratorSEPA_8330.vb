@@ -14,10 +14,10 @@ Public Class XMLGeneratorSEPA_8330
         ' The order's home-banking type picks the output. Type 001 uses the printed report and
         ' type 002 the bulk PDF. Other types set nothing.
         Select Case Me.oPrikazHB.otypHB.XTypFRX.IdTypeHB
-            Case eTypyHomeBank.Typ_8330_001
+            Case eTypyHomeBank.B8330_01P
                 Me.InyTypReportu = 0
                 Me.oreportName = "PrikazNaUhradu_8330"
-            Case eTypyHomeBank.Typ_8330_002
+            Case eTypyHomeBank.B8330_02P
                 Me.InyTypReportu = 1
                 Me.PDFFileName = "FioHromadnyPdf.pdf "
                 Me.FDFFileName = "FioHromadnyPdf_data"

@@ -532,7 +532,7 @@ Public Class XapiAlerter
         If Not String.IsNullOrEmpty(cisloHovoru) Then
             If hovorCislo.Length > 4 Then
                 externyHovor = True
-                komunikacneCislo = uow.FindObject(Of tKomunikacneCislo)(CriteriaOperator.Parse("CisloNormal = ? and ( TypCisla.TypID= ? or TypCisla.TypID= ? ) ", cisloHovoru, eTypCisla.Pevna, eTypCisla.Mobil))
+                komunikacneCislo = uow.FindObject(Of tKomunikacneCislo)(CriteriaOperator.Parse("CisloNormal = ? and ( TypCisla.TypID= ? or TypCisla.TypID= ? ) ", cisloHovoru, eTypCisla.Telefón, eTypCisla.Mobil))
                 If komunikacneCislo IsNot Nothing Then
                     Dim org As tOrganizacia = Nothing
                     If Not komunikacneCislo.Organizacia Is Nothing Then
@@ -568,7 +568,7 @@ Public Class XapiAlerter
             EditForm = New EditCisloPridel(parametre)
             With DirectCast(EditForm.EditObject, tKomunikacneCislo)
                 .Cislo = hovorCislo
-                .TypCisla = CType(.Session, UnitOfWorkEcoSun).FindObject(Of tTypCisla)(CriteriaOperator.Parse("TypID=?", eTypCisla.Pevna))
+                .TypCisla = CType(.Session, UnitOfWorkEcoSun).FindObject(Of tTypCisla)(CriteriaOperator.Parse("TypID=?", eTypCisla.Telefón))
             End With
         Else
             parametre.EditObject = komunikacneCislo

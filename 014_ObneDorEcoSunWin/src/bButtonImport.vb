@@ -118,7 +118,7 @@ Public Class bButtonImport
 		StavImport.DatumPoslednehoImportu = dt
 
 		' An empty path keeps the previous log text.
-		If Not logovySubor.IsEmpty Then StavImport.ImportLog = logovySubor.FileToStr
+		If Not logovySubor.IsEmpty Then StavImport.ImportLog = Subory.FileToStr(logovySubor)
 		StavImport.Stav = Stav
 		If Rocna Then rokString = ", " & Rok & " "
 		' Appends one line per run: time, login, ", <Rok> " only for yearly areas, then "- " and
@@ -132,17 +132,17 @@ Public Class bButtonImport
 	Private Sub SetImage()
 		ToolTip = ""
 		Select Case StavImport?.Stav
-			Case Is = eImportVfpStav.None
+			Case Is = eImportVfpStav.Nič
 				ImageOptions.Image = Nothing
-			Case Is = eImportVfpStav.Success
+			Case Is = eImportVfpStav.OK
 				ImageOptions.Image = My.Resources.Action_Grant
-			Case Is = eImportVfpStav.Failed
+			Case Is = eImportVfpStav.Chyba
 				ImageOptions.Image = My.Resources.Action_Deny
 				ToolTip = "Pri importe sa vyskytla chyba"
-			Case Is = eImportVfpStav.SuccessWarning
+			Case Is = eImportVfpStav.Varovanie
 				ImageOptions.Image = My.Resources.screen1
 				ToolTip = "Importe prešiel s varovaniami - skontrolujte posledný log"
-			Case Is = eImportVfpStav.Aborted
+			Case Is = eImportVfpStav.Prerusene
 				ImageOptions.Image = My.Resources.warning
 				ToolTip = "Import bol prerušený používateľom"
 		End Select

@@ -13,7 +13,7 @@ Public Class bDotyk
 	Private ADE As AplikaciaDataEcosun
 	Private AWE As AplikaciaWinEcoSun
 	Private Uow As UnitOfWorkEcoSun
-	Private Zoznam As BindingList(Of tDotyk)
+	Private Zoznam As System.ComponentModel.BindingList(Of tDotyk)
 	Private Skupina As tDotykSkupina
 	Private EditMod As Boolean
 
@@ -38,7 +38,7 @@ Public Class bDotyk
 
 		' A new empty list is bound before the group lookup, so an unknown group shows an empty
 		' panel instead of the previous group's tiles.
-		Zoznam = New BindingList(Of tDotyk)
+		Zoznam = New System.ComponentModel.BindingList(Of tDotyk)
 		Me.GridControlDotyk.DataSource = Zoznam
 
 		Skupina = Uow.FindObjectByOid(Of tDotykSkupina)(pSkupinaOid, False)

@@ -43,7 +43,7 @@ Public Class bFlyoutPanel
             BtnMapa.ToolTip = "Mapy.sk (Atlas)"
             btnTrasa.Visible = True
 
-        ElseIf contact.Typ = eTypKontaktInfo.EMail Then
+        ElseIf contact.Typ = eTypKontaktInfo.Eamil Then
             BSimpleButton2.Image = My.Resources.Mail1
             ' For an e-mail contact, BtnMapa becomes the send-mail button; its click handler
             ' branches on the contact type to match.
@@ -59,7 +59,7 @@ Public Class bFlyoutPanel
     ''' contact does nothing here.
     ''' </summary>
     Private Sub BSimpleButton4_Click(sender As Object, e As EventArgs) Handles BtnMapa.Click
-        If contact.Typ = eTypKontaktInfo.EMail Then
+        If contact.Typ = eTypKontaktInfo.Eamil Then
             PosliEmil()
         ElseIf contact.Typ = eTypKontaktInfo.Adresa Then
             NamapujCestu(1)

@@ -29,9 +29,9 @@ Public Class bLookUpEditCislo
         EditUnitOfWork = uow
         Typ = lTyp
         MyBase.SetParentObject()
-        If lTyp = eTypCisla.Email Then
+        If lTyp = eTypCisla.Mail Then
             Me.NewObjectButton.ToolTip = My.Resources.Nový_mail_F5
-        ElseIf lTyp = eTypCisla.Fax Or lTyp = eTypCisla.Telefon Then
+        ElseIf lTyp = eTypCisla.Fax Or lTyp = eTypCisla.Telefón Then
             Me.NewObjectButton.ToolTip = My.Resources.Nové_číslo_F5
         End If
 

@@ -18,7 +18,7 @@ Public Class bSearchLookUpEditLinqPripad
         MyBase.New()
 
         ' zziadny means no case type has been chosen yet.
-        lTypPripadu = eTypPripadu.zziadny
+        lTypPripadu = eTypPripadu.Nič
     End Sub
 
     Private Property lTypPripadu As eTypPripadu
@@ -36,9 +36,9 @@ Public Class bSearchLookUpEditLinqPripad
             ' global setting. Otherwise EditForm stays as passed in.
             If VzdyVyberatTypPripadu OrElse (CType(EDP.AplikaciaWin.AplikaciaData, AplikaciaDataEcosun)).Nastavenia.Global.NovyVzhladPripadyFormulare Then
                 ' This reset keeps a cancelled dialog from leaving the type of an earlier pick.
-                lTypPripadu = eTypPripadu.zziadny
+                lTypPripadu = eTypPripadu.Nič
                 Using f As New FormVyberNovehoPripadu(Nothing, EDP.AplikaciaWin.AplikaciaData)
-                    If VzdyVyberatTypPripadu Then f.PredvolPovolenyTyp(eTypPripadu.PricinaHovor)
+                    If VzdyVyberatTypPripadu Then f.PredvolPovolenyTyp(eTypPripadu.Zákazka)
                     If f.ShowDialog = DialogResult.OK Then
                         lTypPripadu = f.TypPripadu
                         EditForm = SpolFunES.DajPripadEditFormType(lTypPripadu)

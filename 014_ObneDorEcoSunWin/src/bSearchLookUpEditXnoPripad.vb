@@ -5,7 +5,7 @@ Public Class bSearchLookUpEditXnoPripad
     Inherits bSearchLookUpEditXno
 
 
-    Private Property lTypPripadu As eTypPripadu = eTypPripadu.bdsj
+    Private Property lTypPripadu As eTypPripadu = eTypPripadu.Nič
 
     ''' <summary>
     ''' EditForm is ByRef; for a new case with the setting off, it keeps whatever value the caller
@@ -22,7 +22,7 @@ Public Class bSearchLookUpEditXnoPripad
 
             If CType(EDP.AplikaciaWin.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.NovyVzhladPripadyFormulare Then
                 ' Reset first so a cancelled dialog never keeps the previously picked type.
-                Me.lTypPripadu = eTypPripadu.bdsj
+                Me.lTypPripadu = eTypPripadu.Nič
                 Dim FormVyberNovehoPripadu As New FormVyberNovehoPripadu(Nothing, EDP.AplikaciaWin.AplikaciaData)
 
                 If FormVyberNovehoPripadu.ShowDialog() = DialogResult.OK Then

@@ -399,11 +399,11 @@ Public Class parPuApiTatrabanka
         If JU() Then
             ' In the JU case only accounts with valid access whose Kod is eJUagenda.Ucet are
             ' listed.
-            filter = CriteriaOperator.Parse($"{tAgendaPenaznyDennik.Fields.APITB_PlatnyPristup} = ? AND {tAgendaPenaznyDennik.Fields.Kod} = ?", True, eJUagenda.Ucet)
+            filter = CriteriaOperator.Parse($"[{NameOf(tAgendaPenaznyDennik.APITB_PlatnyPristup)}] = ? AND [{NameOf(tAgendaPenaznyDennik.Kod)}] = ?", True, eJUagenda.Banka)
             Uow = NastaveniaPuGlobal.Uow
             tmpLinqSource = New XPServerCollectionSourceSun(Uow, GetType(tAgendaPenaznyDennik), filter, False)
         Else
-            filter = CriteriaOperator.Parse($"{tBanka.Fields.APITB_PlatnyPristup} = ?", True)
+            filter = CriteriaOperator.Parse($"[{NameOf(tBanka.APITB_PlatnyPristup)}] = ?", True)
             Uow = NastaveniaPuGlobal.Uow
             tmpLinqSource = New XPServerCollectionSourceSun(Uow, GetType(tBanka), filter, False)
         End If

@@ -105,7 +105,7 @@ Public Class AktivaciaPosliKluc
     End Sub
 
     Private Sub BSimpleButton2_Click(sender As System.Object, e As System.EventArgs) Handles BSimpleButton2.Click
-        Dim rptac As New rpt_Key_SUN
+        Dim rptac As New rpt_Licencie_SUN
 
         ' The report gets its own unit of work over tLicencie; the key, organization and licence
         ' XML are passed as parameters.

@@ -42,7 +42,7 @@ Public Class Demo
 
         Call InitializeComponent()
 
-        oAplikaciaDataSelneRix = (CType(lAppWin.AplikaciaData, Data.AplikaciaDataSelnerix))
+        oAplikaciaDataSelneRix = (CType(lAppWin.AplikaciaData, AplikaciaDataSelnerix))
 
         ' RozzhodniDemo reads oAplikaciaDataSelneRix, so it must be assigned first; the button
         ' handlers use AktualneDemo, which is set only here.

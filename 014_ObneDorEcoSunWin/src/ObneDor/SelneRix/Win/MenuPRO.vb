@@ -95,25 +95,25 @@ Public Class MenuPRO
     Private Sub BarSystemImportExcelOrganizacie_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
 
 		Dim lImportExcel As New ImportExcel(MainHlavneOknoSelneRix.AplikaciaDataSelneRix)
-		lImportExcel.ImportXLS(Data.TypExcelImportu.Organizacie)
+		lImportExcel.ImportXLS(Data.TypExcelImportu.XlsImportOrganizacie)
 	End Sub
 
 	Private Sub BarSystemImportExcelPouzivatelia_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
 
 		Dim lImportExcel As New ImportExcel(MainHlavneOknoSelneRix.AplikaciaDataSelneRix)
-		lImportExcel.ImportXLS(Data.TypExcelImportu.Pouzivatelia)
+		lImportExcel.ImportXLS(Data.TypExcelImportu.XlsImportUzivatelia)
 	End Sub
 
 	Private Sub BarSystemImportExcelOsoby_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
 
 		Dim lImportExcel As New ImportExcel(MainHlavneOknoSelneRix.AplikaciaDataSelneRix)
-		lImportExcel.ImportXLS(Data.TypExcelImportu.Osoby)
+		lImportExcel.ImportXLS(Data.TypExcelImportu.XlsImportOsoby)
 	End Sub
 
 	Private Sub BarSystemImportExcelZariadenia_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
 
 		Dim lImportExcel As New ImportExcel(MainHlavneOknoSelneRix.AplikaciaDataSelneRix)
-		lImportExcel.ImportXLS(Data.TypExcelImportu.Zariadenia)
+		lImportExcel.ImportXLS(Data.TypExcelImportu.XlsImportZariadenia)
 	End Sub
 
 	''' <summary>
@@ -123,7 +123,7 @@ Public Class MenuPRO
 	''' assignments above it.
 	''' </summary>
 	Public Overrides Sub NastavVisibility()
-		Dim lNatavnenieUzemia As Data.tNastaveniaSelneRixGlobal = MainHlavneOknoSelneRix.AplikaciaDataSelneRix.Nastavenia.Global
+		Dim lNatavnenieUzemia As Data.tNastaveniaEcoSunGlobal = MainHlavneOknoSelneRix.AplikaciaDataSelneRix.Nastavenia.Global
 
 		BarProAgendyPrevadzky.Visibility = NastavVisibility(lNatavnenieUzemia.ProModulyPrevadzky)
 		BarProAgendyCisla.Visibility = NastavVisibility(lNatavnenieUzemia.ProModulyKontaktneCisla)
