@@ -87,4 +87,15 @@ Partial Class frmMDIEcoSunMain
         If SpravaTimer IsNot Nothing Then SpravaTimer.Start()
     End Sub
 
+    ''' <summary>
+    ''' First tick after the window is shown with a file on the command line (bMDIMain_Shown): the file is opened as a
+    ''' file sent by a second start of the program is (bMDIMain: RiesSpravu -> OtvorSOSFiles), once.
+    ''' </summary>
+    Private Sub SOSOpenFileTimerTick(sender As Object, e As EventArgs)
+        SOSOpenFileTimer.Stop()
+        Dim lSubor As String = SpustacieParametreFw.volanySubor
+        SpustacieParametreFw.volanySubor = String.Empty
+        If Not String.IsNullOrEmpty(lSubor) Then OtvorSOSFiles(lSubor)
+    End Sub
+
 End Class
