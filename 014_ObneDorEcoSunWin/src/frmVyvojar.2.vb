@@ -193,7 +193,7 @@ Partial Public Class frmVyvojar
         Dim r As New RichEditDocumentServer()
         Dim rv As New RichEditDocumentServer()
 
-        r.LoadDocument(SuborRtf, DocumentFormat.Rtf)
+        r.LoadDocument(SuborRtf, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
         r.Options.MailMerge.DataSource = ULOHY
         r.Options.MailMerge.ViewMergedData = True
         r.Options.Export.Html.EmbedImages = True ' By default, this option is set to false.
@@ -220,10 +220,10 @@ Partial Public Class frmVyvojar
         ' during the merge; attached later, "Location" would stay uncalculated.
         AddHandler Me.RichVysledok.CalculateDocumentVariable, New CalculateDocumentVariableEventHandler(AddressOf Me.RichVysledok_CalculateDocumentVariable)
 
-        r.LoadDocument("D:\Temp\MM\MM.rtf", DocumentFormat.Rtf)
+        r.LoadDocument("D:\Temp\MM\MM.rtf", DevExpress.XtraRichEdit.DocumentFormat.Rtf)
         r.Options.MailMerge.DataSource = ULOHY
         r.MailMerge(RichVysledok.Document)
-        RichVysledok.SaveDocument("D:\Temp\MM\MMV.rtf", DocumentFormat.Rtf)
+        RichVysledok.SaveDocument("D:\Temp\MM\MMV.rtf", DevExpress.XtraRichEdit.DocumentFormat.Rtf)
     End Sub
     ''' <summary>
     ''' Only "Location" is handled; other variable names are left unhandled. Arguments(0) must
@@ -244,7 +244,7 @@ Partial Public Class frmVyvojar
         Dim ULOHY As New XPCollectionSun(Of tUloha)(myUnitOfWork, CriteriaOperator.Parse("Zodpovedny.Oid=?", Me.AplikaciaData.AktualnyUzivatel.Oid))
 
         Dim rt As New RichEditDocumentServer()
-        rt.LoadDocument("C:\Users\jkovac\Documents\Visual Studio 2010\Projects\VB\EcoSun\Default\Šablóny\MailyMerge_NovaUloha.rtf", DocumentFormat.Rtf)
+        rt.LoadDocument("C:\Users\jkovac\Documents\Visual Studio 2010\Projects\VB\EcoSun\Default\Šablóny\MailyMerge_NovaUloha.rtf", DevExpress.XtraRichEdit.DocumentFormat.Rtf)
         rt.Options.Export.Html.EmbedImages = True ' By default, this option is set to false.
         rt.Options.MailMerge.DataSource = ULOHY
         rt.Options.MailMerge.ViewMergedData = True

@@ -83,20 +83,20 @@ Partial Public Class frmVyvojar
         Dim oPocet As Integer
 
         Dim oList As List(Of Guid)
-        Using work As New UnitOfWorkEcoSun(Aplikacia.Data.AplikaciaData)
+        Using work As New UnitOfWorkEcoSun(AplikaciaData)
             ' Only the first 300 organisation Oids are read, in a unit of work that is closed
             ' before any form opens.
             oList = (From t In New DevExpress.Xpo.XPQuery(Of tOrganizacia)(work) Select t.Oid).Take(300).ToList()
         End Using
 
         oPocet = 1
-        For Each org In oList
+        For Each org As Guid In oList
             ' Each form gets a fresh unit of work, so loaded objects do not pile up in one session
             ' across the whole run.
-            Using work As New UnitOfWorkEcoSun(Aplikacia.Data.AplikaciaData)
+            Using work As New UnitOfWorkEcoSun(AplikaciaData)
 
                 Detail = New Fw.Win.EditDetailParametre
-                Detail.AplikaciaWin = Fw.Win.Aplikacia.Win.AplikaciaWin
+                Detail.AplikaciaWin = AplikaciaWin
                 Detail.EditMod = Fw.Win.EditMod.Edit
                 Detail.EditObject = work.GetObjectByKey(Of Data.tOrganizacia)(org)
 
@@ -154,7 +154,7 @@ Partial Public Class frmVyvojar
         Dim kartyQ = New DevExpress.Xpo.XPQuery(Of tKarta)(work)
         ' There is no Distinct, so a catalogue shared by several cards appears once per card and
         ' is recalculated that many times. Count then counts cards rather than unique catalogues.
-        Dim katalogy = (From kar In kartyQ Where kar.Katalog.VariantTyp = CInt(VariantTypEnum.Variantovy)).Select(Function(kar) kar.Katalog).ToList()
+        Dim katalogy = (From kar In kartyQ Where kar.Katalog.VariantTyp = tKatalog.eVariantTyp.[Variant]).Select(Function(kar) kar.Katalog).ToList()
 
         Dim p As Integer
         ' The progress total matches the loop counter. With 3 entries, p reports 1, 2 and 3 of 3.

@@ -81,7 +81,7 @@ Partial Public Class frmVyvojar
 
 			Dim esw As tEvidovanySW
 
-			For Each org In organizacie
+			For Each org As tOrganizacia In organizacie
 
 
 				' Organisations that already have a non-retired DnFU record are skipped, so
@@ -102,7 +102,7 @@ Partial Public Class frmVyvojar
 
 				esw.Nazov = "Slovensko.Digital API"
 				esw.DatumNadobudnutia = #1/1/2023#
-				esw.Kvartal = eEswKvartal._Q1
+				esw.Kvartal = eEswKvartal.Q1
 				esw.UP = True
 				esw.Podpora = True
 

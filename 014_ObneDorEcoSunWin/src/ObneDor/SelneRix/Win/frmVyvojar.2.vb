@@ -16,7 +16,7 @@ Partial Public Class frmVyvojar
     Implements iFiscalSelneRixForm
 
     Private Sub EvvevioPrenosNazvu_Click(sender As Object, e As EventArgs) Handles EvvevioPrenosNazvu.Click
-        Dim dsUOW = New UnitOfWorkSelneRix(AplikaciaDataSelneRix)
+        Dim dsUOW = New UnitOfWorkSelneRix(AplikaciaDataEcoSun)
 
         ' Only entries with a catalogue number are loaded. Grouping on Oid keeps one row per
         ' catalogue entry.
@@ -66,7 +66,7 @@ Partial Public Class frmVyvojar
     End Sub
 
     Private Sub BSimpleButtonVyhladanieKariet_Click(sender As Object, e As EventArgs) Handles BSimpleButtonVyhladanieKariet.Click
-        Dim dsUOW = New UnitOfWorkSelneRix(AplikaciaDataSelneRix)
+        Dim dsUOW = New UnitOfWorkSelneRix(AplikaciaDataEcoSun)
         ' Stock cards come from the 2018 unit of work, while the target warehouse and its cards
         ' are read from dsUOW.
         Dim ouow = DatoveFunkcieSelnerix.DajUowRoka("2018", dsUOW, False, "1")
@@ -113,7 +113,7 @@ Partial Public Class frmVyvojar
 
         AplikaciaWin.SplashClose(False)
 
-        Subory.StrToFile(writer.ToString, Path.Combine(AplikaciaDataSelneRix.Cesty.LogDir, "EvvevioKarty.csv"), True, "")
+        Subory.StrToFile(writer.ToString, Path.Combine(AplikaciaDataEcoSun.Cesty.LogDir, "EvvevioKarty.csv"), True, "")
     End Sub
 
     Private Function KartaJeValidna(karta As tKartaSkladova) As Boolean
@@ -140,7 +140,7 @@ Partial Public Class frmVyvojar
     End Sub
 
     Private Sub VytvorOrganizaciu()
-        Using spolocneData As New SpolocneAppDataSelneRix()
+        Using spolocneData As New SpolocneAppDataEcoSun()
             ' The data layer must be set on ADE before the unit of work is created on it.
             ' Everything is disposed in reverse order when the Using blocks end.
             Using dataLayer As New SimpleDataLayerSun(New DevExpress.Xpo.DB.InMemoryDataStore(DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema))
@@ -161,7 +161,7 @@ Partial Public Class frmVyvojar
     Private Sub BSimpleButtonFTP_Click(sender As Object, e As EventArgs) Handles BSimpleButtonFTP.Click
         Dim file As FileInfo = Nothing
         Dim chyba As String = String.Empty
-        Dim uow = New UnitOfWorkSelneRix(AplikaciaDataSelneRix)
+        Dim uow = New UnitOfWorkSelneRix(AplikaciaDataEcoSun)
         ' Answering yes runs the batch test instead of the single upload.
         If Info.Yn("test vsetko?") Then
             testFTP()

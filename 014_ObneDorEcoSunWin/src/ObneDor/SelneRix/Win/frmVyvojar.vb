@@ -56,7 +56,7 @@ Partial Public Class frmVyvojar
     End Sub
 
     Private Function GenerujBlocky(Pocet As Integer) As Boolean
-        Dim Uow As New UnitOfWorkSelneRix(AplikaciaDataSelneRix)
+        Dim Uow As New UnitOfWorkSelneRix(AplikaciaDataEcoSun)
         Dim Pom As String = String.Empty
         ' The fiscal layer must be initialised before VratParagonNovy and VratPlatidloHotovost are
         ' called.
@@ -143,7 +143,7 @@ Partial Public Class frmVyvojar
     End Sub
 
     Private Sub cmdVyvojarBramerio_Click(sender As Object, e As EventArgs) Handles cmdVyvojarBramerio.Click
-        Dim ObjFrm As New VyvojarBramerio(CType(AplikaciaWinSelneRix, AplikaciaWin)) : ObjFrm.ShowDialog()
+        Dim ObjFrm As New VyvojarBramerio(CType(AplikaciaWinEcoSun, AplikaciaWin)) : ObjFrm.ShowDialog()
     End Sub
 
     Private Sub btnDoplnUhrady_Click(sender As Object, e As EventArgs) Handles btnDoplnUhrady.Click
@@ -183,7 +183,7 @@ Partial Public Class frmVyvojar
     End Sub
 
     Private Sub BSimpleButtonOpravSaldo_Click(sender As Object, e As EventArgs) Handles BSimpleButtonOpravSaldo.Click
-        Dim Uow As New UnitOfWorkSelneRix(AplikaciaDataSelneRix)
+        Dim Uow As New UnitOfWorkSelneRix(AplikaciaDataEcoSun)
         Dim saldoList = From sal As tSaldo In New XPQuery(Of tSaldo)(Uow) Select sal
         Dim oidZdrojList As New List(Of Guid)()
         ' Rows with an empty OidZdroj are skipped below, so this starting value never matches the
@@ -239,7 +239,7 @@ Partial Public Class frmVyvojar
     End Sub
 
     Private Sub BSimpleButtonSchedulerResourceTree_Click(sender As Object, e As EventArgs) Handles BSimpleButtonSchedulerResourceTree.Click
-        Dim z As New GridUzivatelUlohaCasOs(Me.AplikaciaWinSelneRix, Guid.Empty)
+        Dim z As New GridUzivatelUlohaCasOs(Me.AplikaciaWinEcoSun, Guid.Empty)
         z.ShowDialog()
     End Sub
 
@@ -250,7 +250,7 @@ Partial Public Class frmVyvojar
         Dim index As Integer = 0, message As String = String.Empty
         Dim sb As New StringBuilder()
 
-        Dim Uow As New UnitOfWorkSelneRix(AplikaciaDataSelneRix)
+        Dim Uow As New UnitOfWorkSelneRix(AplikaciaDataEcoSun)
 
         Dim ztvQuery = New XPQuery(Of tZariadenie)(Uow)
         ' Only devices with more than 15 inspections are processed.
@@ -291,7 +291,7 @@ Partial Public Class frmVyvojar
         If Not Guid.TryParse(OidZariadenie, pomGuid) OrElse Not Guid.TryParse(OidPrehliadka, pomGuid) OrElse Not Guid.TryParse(OidUloha, pomGuid) Then Exit Sub
 
         ' Engines not listed exit without deleting anything.
-        Select Case AplikaciaDataSelneRix.SQLEngine()
+        Select Case AplikaciaDataEcoSun.SQLEngine()
 
             Case eSQLEngineType.PostgreSQL
                 SQLstrMeranie = $"DELETE V FROM ""tMeranieVelicina"" V LEFT JOIN ""tPrehliadka"" P ON ""V"".""Prehliadka"" = ""P"".""Oid"" LEFT JOIN ""tUloha"" U ON ""U"".""Oid""=""P"".""Oid"" WHERE ""U"".""Zariadenie"" = {OidZariadenie} AND ""U"".""Oid"" <> {OidPrehliadka} AND ""U"".""Oid"" <> {OidUloha}"
