@@ -1050,6 +1050,8 @@ Public Enum eTpoh
     CSP = 630
     <System.ComponentModel.Description("CSV")>
     CSV = 640
+    <System.ComponentModel.Description("Reklamácia")>
+    Reklamacia = 650
     <System.ComponentModel.Description("PPD")>
     PPD = 700
     <System.ComponentModel.Description("VPD")>

@@ -84,7 +84,7 @@ Public Class CategoryHelper
             .CategoryCode = skupina.Kod,
             .Name = skupina.Nazov,
             .Pictures = DajPicturesKategorie(skupina),
-            .DisplayStyle = If(skupina.TypZobrazenia, CategoryDisplayStyle.TilesLayout, CategoryDisplayStyle.ListLayout)
+            .DisplayStyle = If(skupina.TypZobrazenia, CategoryDisplayStyle.ChildCategories, CategoryDisplayStyle.Products)
         }
         Return KategorieStrom
     End Function

@@ -55,7 +55,7 @@ Public Class CustomerHelper
         If organizacia Is Nothing Then Return Nothing
 
         Dim r As New Customer
-        If organizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+        If organizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
             r.CustomerType = CustomerType.Citizen
         Else
             r.CustomerType = CustomerType.Company
@@ -203,8 +203,8 @@ Public Class CustomerHelper
                     PridajAdresy(c, uow, zakaznik)
 
                     PridajKontakt(zakaznik, c.MobileNumber, eTypCisla.Mobil)
-                    PridajKontakt(zakaznik, c.PhoneNumber, eTypCisla.Pevna)
-                    PridajKontakt(zakaznik, c.EmailAddress, eTypCisla.Email)
+                    PridajKontakt(zakaznik, c.PhoneNumber, eTypCisla.Telefón)
+                    PridajKontakt(zakaznik, c.EmailAddress, eTypCisla.Mail)
             End Select
 
             ' One commit saves the organization, person, addresses and contacts together.
@@ -216,9 +216,9 @@ Public Class CustomerHelper
 
     Private Sub PriradCustomerType(organizacia As tOrganizacia, customerType As CustomerType)
         If customerType = CustomerType.Citizen Then
-            organizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba
+            organizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický
         Else
-            organizacia.PravnySubjekt = EnumPravnySubjekt.NeuvedenePS
+            organizacia.PravnySubjekt = EnumPravnySubjekt.Nezaradený
         End If
     End Sub
 

@@ -11,6 +11,10 @@ Public Class DataConfiguration
     'Nastavuje sa podla stareho systemu
     Public Property KonverziaKodovania As Integer
 
+    ''' <summary> Holds nothing to release: the settings are read from their file and kept as plain values. </summary>
+    Public Sub Dispose()
+    End Sub
+
 
 
 End Class

@@ -74,9 +74,9 @@ Public Class DatoveProstredie
             Dim vysledok As eDphVypocet
             Select Case CInt(AplikaciaData.Nastavenia.GlobalOasis.GetMemberValue("CharakterCeny" & Me.HladinaCeny))
                 Case 10
-                    vysledok = eDphVypocet.ZadanieDph
+                    vysledok = eDphVypocet.Zhora
                 Case Else
-                    vysledok = eDphVypocet.ZadanieDph
+                    vysledok = eDphVypocet.Zhora
             End Select
             Return vysledok
         End Get

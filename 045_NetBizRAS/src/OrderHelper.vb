@@ -74,7 +74,7 @@ Public Class OrderHelper
                 End If
                 ' Nothing when no document type carries the configured code.
                 obj.Typ = uow.Query(Of ObneDor.EcoSun.Data.tDokladTyp).Where(Function(t) t.Kod = dp.WebObchod.ObjImpTypDokladu).Select(Function(t) t).FirstOrDefault
-                obj.StavOBJ = ObneDor.EcoSun.Data.tDokladOPF.eStavObjednavky.Nezadana
+                obj.StavOBJ = ObneDor.EcoSun.Data.tDokladOPF.eStavObjednavky.Vytvorena
                 obj.OBJ = True
                 If c.DeliveryMethod.IsNotEmpty Then
                     obj.Doprava = ObneDor.Fw.Data.DataSpolFun.GetObject(Of ObneDor.EcoSun.Data.tDoprava)("Nazov", c.DeliveryMethod, uow, True)
@@ -229,7 +229,7 @@ Public Class OrderHelper
         With pol.Katalog
             lsMJPTMP = .VydajoveMJAll
             mjp = .VydajovaMJ
-            If pol.DokladFenrevel.Tpoh = ObneDor.EcoSun.Data.eTpoh.Reklamacia600 Then mjp = Nothing 'pri reklamácii sa výdajová MJ nenastavuje
+            If pol.DokladFenrevel.Tpoh = ObneDor.EcoSun.Data.eTpoh.Reklamacia Then mjp = Nothing 'pri reklamácii sa výdajová MJ nenastavuje
             If .Charakter = 30 Then lsMJPTMP = .VsetkyMJPreNeskladove
         End With
         Dim lsMJP As List(Of ObneDor.EcoSun.Data.MJPVforList) = lsMJPTMP
@@ -275,7 +275,7 @@ Public Class OrderHelper
             kat.Oid = itm.ProductId
             kat.Cislo = DajKorektnyRetazec(itm.ProductCode)
             kat.Nazov = DajKorektnyRetazec(itm.ProductName)
-            kat.DphSadzba = ObneDor.EcoSun.Data.tDphSadzba.DajPlatnuSadzbu(ObneDor.EcoSun.Data.eDphTyp.Zakladna, Now, uow)
+            kat.DphSadzba = ObneDor.EcoSun.Data.tDphSadzba.DajPlatnuSadzbu(ObneDor.EcoSun.Data.eDphTyp.Základná, Now, uow)
         End If
         Return New ObneDor.EcoSun.Data.tKartaSkladova(uow) With {.Katalog = kat, .Sklad = uow.Query(Of ObneDor.EcoSun.Data.tSklad).Where(Function(s) s.Cislo = dp.WebObchod.ObjImpSklad).Select(Function(s) s).FirstOrDefault}
     End Function

@@ -203,7 +203,7 @@ Public Class ProductHelper
         End If
         Pomocny.ZaDatum = Now.Date
         Pomocny.CenovaHladina = hladina
-        Pomocny.CenaVypocet = eDphVypocet.CenaBezDPH
+        Pomocny.CenaVypocet = eDphVypocet.Zdola
         Pomocny.CenaVypocet = Me.dp.CenaVypocet
         Pomocny.OidMenyZaCenu = Guid.Empty
         Pomocny.PripravPoliaPreCenuKarty(uow)
@@ -218,29 +218,29 @@ Public Class ProductHelper
         Dim Pomocny As New Dictionary(Of eCenoveHladiny, tMena)
         Dim IndexH As eCenoveHladiny = Me.dp.WebObchod.KartyExpCena
         Dim [Global] As tNastaveniaOasisGlobal = uow.AplikaciaDataEcoSun.Nastavenia.GlobalOasis
-        If [Global].CharakterCeny1 <> eCharakterCeny.LenInfoPolicko And [Global].MenaCeny1 IsNot Nothing And IndexH <> eCenoveHladiny.eCenovaHladina1 Then
-            Pomocny.Add(eCenoveHladiny.eCenovaHladina1, [Global].MenaCeny1)
+        If [Global].CharakterCeny1 <> eCharakterCeny.Nepoužívať And [Global].MenaCeny1 IsNot Nothing And IndexH <> eCenoveHladiny.Cena_1 Then
+            Pomocny.Add(eCenoveHladiny.Cena_1, [Global].MenaCeny1)
         End If
-        If [Global].CharakterCeny2 <> eCharakterCeny.LenInfoPolicko And [Global].MenaCeny2 IsNot Nothing And IndexH <> eCenoveHladiny.eCenovaHladina2 Then
-            Pomocny.Add(eCenoveHladiny.eCenovaHladina2, [Global].MenaCeny2)
+        If [Global].CharakterCeny2 <> eCharakterCeny.Nepoužívať And [Global].MenaCeny2 IsNot Nothing And IndexH <> eCenoveHladiny.Cena_2 Then
+            Pomocny.Add(eCenoveHladiny.Cena_2, [Global].MenaCeny2)
         End If
-        If [Global].CharakterCeny3 <> eCharakterCeny.LenInfoPolicko And [Global].MenaCeny3 IsNot Nothing And IndexH <> eCenoveHladiny.eCenovaHladina3 Then
-            Pomocny.Add(eCenoveHladiny.eCenovaHladina3, [Global].MenaCeny3)
+        If [Global].CharakterCeny3 <> eCharakterCeny.Nepoužívať And [Global].MenaCeny3 IsNot Nothing And IndexH <> eCenoveHladiny.Cena_3 Then
+            Pomocny.Add(eCenoveHladiny.Cena_3, [Global].MenaCeny3)
         End If
-        If [Global].CharakterCeny4 <> eCharakterCeny.LenInfoPolicko And [Global].MenaCeny4 IsNot Nothing And IndexH <> eCenoveHladiny.eCenovaHladina4 Then
-            Pomocny.Add(eCenoveHladiny.eCenovaHladina4, [Global].MenaCeny4)
+        If [Global].CharakterCeny4 <> eCharakterCeny.Nepoužívať And [Global].MenaCeny4 IsNot Nothing And IndexH <> eCenoveHladiny.Cena_4 Then
+            Pomocny.Add(eCenoveHladiny.Cena_4, [Global].MenaCeny4)
         End If
-        If [Global].CharakterCeny5 <> eCharakterCeny.LenInfoPolicko And [Global].MenaCeny5 IsNot Nothing And IndexH <> eCenoveHladiny.eCenovaHladina5 Then
-            Pomocny.Add(eCenoveHladiny.eCenovaHladina5, [Global].MenaCeny5)
+        If [Global].CharakterCeny5 <> eCharakterCeny.Nepoužívať And [Global].MenaCeny5 IsNot Nothing And IndexH <> eCenoveHladiny.Cena_5 Then
+            Pomocny.Add(eCenoveHladiny.Cena_5, [Global].MenaCeny5)
         End If
-        If [Global].CharakterCeny6 <> eCharakterCeny.LenInfoPolicko And [Global].MenaCeny6 IsNot Nothing And IndexH <> eCenoveHladiny.eCenovaHladina6 Then
-            Pomocny.Add(eCenoveHladiny.eCenovaHladina6, [Global].MenaCeny6)
+        If [Global].CharakterCeny6 <> eCharakterCeny.Nepoužívať And [Global].MenaCeny6 IsNot Nothing And IndexH <> eCenoveHladiny.Cena_6 Then
+            Pomocny.Add(eCenoveHladiny.Cena_6, [Global].MenaCeny6)
         End If
-        If [Global].CharakterCeny7 <> eCharakterCeny.LenInfoPolicko And [Global].MenaCeny7 IsNot Nothing And IndexH <> eCenoveHladiny.eCenovaHladina7 Then
-            Pomocny.Add(eCenoveHladiny.eCenovaHladina7, [Global].MenaCeny7)
+        If [Global].CharakterCeny7 <> eCharakterCeny.Nepoužívať And [Global].MenaCeny7 IsNot Nothing And IndexH <> eCenoveHladiny.Cena_7 Then
+            Pomocny.Add(eCenoveHladiny.Cena_7, [Global].MenaCeny7)
         End If
-        If [Global].CharakterCeny8 <> eCharakterCeny.LenInfoPolicko And [Global].MenaCeny8 IsNot Nothing And IndexH <> eCenoveHladiny.eCenovaHladina8 Then
-            Pomocny.Add(eCenoveHladiny.eCenovaHladina8, [Global].MenaCeny8)
+        If [Global].CharakterCeny8 <> eCharakterCeny.Nepoužívať And [Global].MenaCeny8 IsNot Nothing And IndexH <> eCenoveHladiny.Cena_8 Then
+            Pomocny.Add(eCenoveHladiny.Cena_8, [Global].MenaCeny8)
         End If
         Return Pomocny
     End Function
@@ -359,7 +359,7 @@ Public Class ProductHelper
             CenyNaKarte.SkladNeviazany = True
             ' Depending on CenaVypocet, the best price is either the gross or the net figure.
             ' DajNajlepsiuCenu2 derives the other one using the item's VAT rate.
-            If dp.CenaVypocet = eDphVypocet.CenaSDPH Then
+            If dp.CenaVypocet = eDphVypocet.Zhora Then
                 CenasDph = DajNajlepsiuCenu(karta)
                 CenaBezDph = DajNajlepsiuCenu2(katalog.DphSadzba, CenasDph)
             Else
@@ -371,7 +371,7 @@ Public Class ProductHelper
                                                .OriginalBase = DajDefaultCenuBezDPH(karta), .OriginalWithVAT = DajDefaultCenuSDPH(karta), .Currency = DirectCast(karta.Uow.PomocnyObjekt, CenyNaKarte).KodMenyZaCenu}
         Else
             CenyNaKarte.SkladNeviazany = False
-            If dp.CenaVypocet = eDphVypocet.CenaSDPH Then
+            If dp.CenaVypocet = eDphVypocet.Zhora Then
                 CenasDph = DajNajlepsiuCenu(katalog)
                 CenaBezDph = DajNajlepsiuCenu2(katalog.DphSadzba, CenasDph)
                 Deposit = DajNajlepsiuCenu2(katalog.DphSadzba, DajObalDefaultCenuBezDPH(katalog, p))
@@ -556,10 +556,10 @@ Public Class ProductHelper
     End Sub
 
     Private Sub NaplnZoznamKategorii(zoznamKategorii As ICollection(Of Guid), katalog As tKatalog)
-        If String.IsNullOrEmpty(katalog.StromKategoriiOid) = True Then Exit Sub
+        If String.IsNullOrEmpty(katalog.CheckedOid) = True Then Exit Sub
         ' Every segment must parse as a Guid. An empty segment, such as one left by a trailing
         ' semicolon, makes Guid.Parse throw and fails the product.
-        Dim kategorie() As String = katalog.StromKategoriiOid.Split(";"c)
+        Dim kategorie() As String = katalog.CheckedOid.Split(";"c)
         For Each i1 In kategorie
             zoznamKategorii.Add(Guid.Parse(i1))
         Next
@@ -575,8 +575,8 @@ Public Class ProductHelper
     Private Function DajNajlepsiuCenu2(DphSadzba As tDphSadzba, cena As Decimal) As Decimal
         Dim DphSadzbaText As Decimal
 
-        If dp.CenaVypocet = eDphVypocet.CenaSDPH Then
-            PrepoctyOasis.VypocitajCenyZhora(DphSadzbaText, cena, DphSadzba, eCharakterCeny.Zakladna, Zaokruhlenie, False)
+        If dp.CenaVypocet = eDphVypocet.Zhora Then
+            PrepoctyOasis.VypocitajCenyZhora(DphSadzbaText, cena, DphSadzba, eCharakterCeny.Maloobchodná, Zaokruhlenie, False)
         Else
             PrepoctyOasis.VypocitajCenyZdola(cena, DphSadzbaText, DphSadzba, 0, Zaokruhlenie, False)
         End If
@@ -632,7 +632,7 @@ Public Class ProductHelper
         ' When PouzitaCenaZCennika is Nothing, the comparison yields Nothing and the If is not
         ' taken, so the member value stays. An Oid missing from zoznamCennikov gives the enum's
         ' default value.
-        If CenyNaKarte.PouzitaCenaZCennika?.Typ <> eTypCenovehoVztahu.Neuvedene Then
+        If CenyNaKarte.PouzitaCenaZCennika?.Typ <> tCennik.eTypCennika.CenaZKarty Then
             druh = (From d In zoznamCennikov Where d.Oid = CenyNaKarte.PouzitaCenaZCennika.Oid Select d.DruhCeny).FirstOrDefault
         End If
 
@@ -641,13 +641,13 @@ Public Class ProductHelper
 
     Friend Function DajProductPriceType(DruhCeny As eDruhCeny) As ProductPriceType
         Select Case DruhCeny
-            Case eDruhCeny.StandardnaCena
+            Case eDruhCeny.Bezna
                 Return ProductPriceType.Standard
-            Case eDruhCeny.AkciovaCena
+            Case eDruhCeny.Novinka
                 Return ProductPriceType.Introduction
-            Case eDruhCeny.VypredajovaCena
+            Case eDruhCeny.Vypredaj
                 Return ProductPriceType.Sale
-            Case eDruhCeny.ZlavnenaCena
+            Case eDruhCeny.Zlava
                 Return ProductPriceType.Discount
             Case Else
                 Return ProductPriceType.Standard    ' nieje ani definovana spec cena ani standard cena tak vrati default typ = standard

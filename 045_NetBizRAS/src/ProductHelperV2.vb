@@ -423,7 +423,7 @@ Public Class ProductHelperV2
         cenyNaKarte.ZaDatum = Now.Date
 
         cenyNaKarte.CenovaHladina = hladina
-        cenyNaKarte.CenaVypocet = eDphVypocet.CenaObsahujeDPH
+        cenyNaKarte.CenaVypocet = eDphVypocet.Zhora
         cenyNaKarte.CenaVypocet = dp.CenaVypocet
         cenyNaKarte.OidMenyZaCenu = Guid.Empty
 
@@ -448,14 +448,14 @@ Public Class ProductHelperV2
 
         ' A foreign-currency level is exported only when it has a price character and a currency
         ' and is not the shop's primary level. The primary level is already the default price.
-        If Not globOasis.CharakterCeny1 = eCharakterCeny.NULL And globOasis.MenaCeny1 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena1 Then zoznam.Add(eCenoveHladiny.Cena1, globOasis.MenaCeny1)
-        If Not globOasis.CharakterCeny2 = eCharakterCeny.NULL And globOasis.MenaCeny2 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena2 Then zoznam.Add(eCenoveHladiny.Cena2, globOasis.MenaCeny2)
-        If Not globOasis.CharakterCeny3 = eCharakterCeny.NULL And globOasis.MenaCeny3 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena3 Then zoznam.Add(eCenoveHladiny.Cena3, globOasis.MenaCeny3)
-        If Not globOasis.CharakterCeny4 = eCharakterCeny.NULL And globOasis.MenaCeny4 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena4 Then zoznam.Add(eCenoveHladiny.Cena4, globOasis.MenaCeny4)
-        If Not globOasis.CharakterCeny5 = eCharakterCeny.NULL And globOasis.MenaCeny5 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena5 Then zoznam.Add(eCenoveHladiny.Cena5, globOasis.MenaCeny5)
-        If Not globOasis.CharakterCeny6 = eCharakterCeny.NULL And globOasis.MenaCeny6 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena6 Then zoznam.Add(eCenoveHladiny.Cena6, globOasis.MenaCeny6)
-        If Not globOasis.CharakterCeny7 = eCharakterCeny.NULL And globOasis.MenaCeny7 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena7 Then zoznam.Add(eCenoveHladiny.Cena7, globOasis.MenaCeny7)
-        If Not globOasis.CharakterCeny8 = eCharakterCeny.NULL And globOasis.MenaCeny8 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena8 Then zoznam.Add(eCenoveHladiny.Cena8, globOasis.MenaCeny8)
+        If Not globOasis.CharakterCeny1 = eCharakterCeny.Nepoužívať And globOasis.MenaCeny1 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena_1 Then zoznam.Add(eCenoveHladiny.Cena_1, globOasis.MenaCeny1)
+        If Not globOasis.CharakterCeny2 = eCharakterCeny.Nepoužívať And globOasis.MenaCeny2 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena_2 Then zoznam.Add(eCenoveHladiny.Cena_2, globOasis.MenaCeny2)
+        If Not globOasis.CharakterCeny3 = eCharakterCeny.Nepoužívať And globOasis.MenaCeny3 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena_3 Then zoznam.Add(eCenoveHladiny.Cena_3, globOasis.MenaCeny3)
+        If Not globOasis.CharakterCeny4 = eCharakterCeny.Nepoužívať And globOasis.MenaCeny4 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena_4 Then zoznam.Add(eCenoveHladiny.Cena_4, globOasis.MenaCeny4)
+        If Not globOasis.CharakterCeny5 = eCharakterCeny.Nepoužívať And globOasis.MenaCeny5 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena_5 Then zoznam.Add(eCenoveHladiny.Cena_5, globOasis.MenaCeny5)
+        If Not globOasis.CharakterCeny6 = eCharakterCeny.Nepoužívať And globOasis.MenaCeny6 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena_6 Then zoznam.Add(eCenoveHladiny.Cena_6, globOasis.MenaCeny6)
+        If Not globOasis.CharakterCeny7 = eCharakterCeny.Nepoužívať And globOasis.MenaCeny7 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena_7 Then zoznam.Add(eCenoveHladiny.Cena_7, globOasis.MenaCeny7)
+        If Not globOasis.CharakterCeny8 = eCharakterCeny.Nepoužívať And globOasis.MenaCeny8 IsNot Nothing And Not PrimarnaHladina = eCenoveHladiny.Cena_8 Then zoznam.Add(eCenoveHladiny.Cena_8, globOasis.MenaCeny8)
 
         Return zoznam
 
@@ -489,7 +489,7 @@ Public Class ProductHelperV2
         prod.Category5 = katalog.Kategoria5?.Nazov
 
         prod.VariantType = katalog.VariantTyp
-        If katalog.VariantTyp = tKatalog.eVariantTyp.Rozmer Then
+        If katalog.VariantTyp = tKatalog.eVariantTyp.Variant Then
             prod.VariantCode = katalog.VariantKod
         End If
 
@@ -609,7 +609,7 @@ Public Class ProductHelperV2
         If karta IsNot Nothing Then
             CenyNaKarte.SkladNeviazany = True
             'nevariantna nezviazana---------------
-            If dp.CenaVypocet = eDphVypocet.CenaBezDPH Then
+            If dp.CenaVypocet = eDphVypocet.Zdola Then
                 CenasDph = DajNajlepsiuCenu(karta, , )
 
                 CenaBezDph = DajNajlepsiuCenu2(katalog.DphSadzba, CenasDph)
@@ -631,7 +631,7 @@ Public Class ProductHelperV2
             'hlavna/referencna karta------------------
             CenyNaKarte.SkladNeviazany = False
 
-            If dp.CenaVypocet = eDphVypocet.CenaBezDPH Then
+            If dp.CenaVypocet = eDphVypocet.Zdola Then
                 CenasDph = DajNajlepsiuCenu(katalog)
                 CenaBezDph = DajNajlepsiuCenu2(katalog.DphSadzba, CenasDph)
                 ' The deposit price is converted only in this branch, and only items priced from
@@ -915,9 +915,9 @@ Public Class ProductHelperV2
         ' The category tree is a semicolon-separated list of Guids. An empty segment, such as one
         ' left by a trailing semicolon, or any malformed entry makes Guid.Parse throw
         ' FormatException, and that aborts the whole export.
-        If String.IsNullOrEmpty(katalog.StromKategoriiOid) Then Exit Sub
+        If String.IsNullOrEmpty(katalog.CheckedOid) Then Exit Sub
 
-        Dim OidOldIds() As String = katalog.StromKategoriiOid.Split(";"c)
+        Dim OidOldIds() As String = katalog.CheckedOid.Split(";"c)
 
         For Each key As String In OidOldIds
             zoznamKategorii.Add(Guid.Parse(key))
@@ -944,10 +944,10 @@ Public Class ProductHelperV2
         Dim sbezDPH As Decimal = 0D
 
 
-        If dp.CenaVypocet = eDphVypocet.CenaBezDPH Then
-            PrepoctyOasis.VypocitajCenyZhora(sbezDPH, cena, DphSadzba, eCharakterCeny.DoplnTyp, Zaokruhlenie, False)
+        If dp.CenaVypocet = eDphVypocet.Zdola Then
+            PrepoctyOasis.VypocitajCenyZhora(sbezDPH, cena, DphSadzba, eCharakterCeny.Maloobchodná, Zaokruhlenie, False)
         Else
-            PrepoctyOasis.VypocitajCenyZdola(cena, sbezDPH, DphSadzba, eCharakterCeny.Cena, Zaokruhlenie, False)
+            PrepoctyOasis.VypocitajCenyZdola(cena, sbezDPH, DphSadzba, eCharakterCeny.Veľkoobchodná, Zaokruhlenie, False)
         End If
 
         Return ZaokruhliCenu(sbezDPH)
@@ -984,7 +984,7 @@ Public Class ProductHelperV2
     Private Function DajObalDefaultCenuBezDPH(katalog As tKatalog, p As Product) As Decimal
         ' Only the first deposit-type unit with a packaging item counts. zoznamMJPV holds only
         ' items loaded in DajKatalog's batches, so unbound items are never found here.
-        Dim tmpObal = zoznamMJPV.Where(Function(m) m.Katalog.Oid = katalog.Oid And m.Typ = eTypMJ.Obal AndAlso m.Obal IsNot Nothing).Select(Function(m) m).FirstOrDefault
+        Dim tmpObal = zoznamMJPV.Where(Function(m) m.Katalog.Oid = katalog.Oid And m.Typ = eTypMJ.ObalOddeliteľný AndAlso m.Obal IsNot Nothing).Select(Function(m) m).FirstOrDefault
         If tmpObal IsNot Nothing Then
             p.DepositName = tmpObal.Obal.Nazov
             ' The packaging item's price can be read because its Oid was added to the price
@@ -1022,7 +1022,7 @@ Public Class ProductHelperV2
 
         ' When the helper holds no price-list item, the comparison yields Nothing, which If treats
         ' as False. The item's own price kind is then kept.
-        If CjCennik?.Typ <> ObneDor.EcoSun.Data.CenyNaKarte.CennikItem.eCennikTyp.Nenajdene Then
+        If CjCennik?.Typ <> tCennik.eTypCennika.CenaZKarty Then
             ' If the price-list item is not in zoznamCennikov, FirstOrDefault gives the enum's
             ' default value instead of failing.
             x = zoznamCennikov.Where(Function(d) d.Oid = CenyNaKarte.PouzitaCenaZCennika.Oid).Select(Function(d) d.DruhCeny).FirstOrDefault
@@ -1035,9 +1035,9 @@ Public Class ProductHelperV2
     Friend Function DajProductPriceType(DruhCeny As eDruhCeny) As ProductPriceType
         ' Any price kind not listed maps to Standard.
         Select Case DruhCeny
-            Case eDruhCeny.Standardna
+            Case eDruhCeny.Bezna
                 Return ProductPriceType.Standard
-            Case eDruhCeny.Akciova
+            Case eDruhCeny.Novinka
                 Return ProductPriceType.Introduction
             Case eDruhCeny.Vypredaj
                 Return ProductPriceType.Sale

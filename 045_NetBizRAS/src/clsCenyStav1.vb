@@ -220,7 +220,7 @@ Public Class clsCenyStav1
 					tozZoz = True
 					BezDPH = bezDPH_Najl
 				End If
-				PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Karta.Katalog.DphSadzba, eCharakterCeny.PlatneCeny, Zaokruhlenie, True)
+				PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Karta.Katalog.DphSadzba, eCharakterCeny.Veľkoobchodná, Zaokruhlenie, True)
 			Else
 				SDPH = Karta.NajlepsiaCena
 				sDPH_Najl = DajNajlepsiuCenuSoZlavou(SDPH, org, Katalog)
@@ -228,7 +228,7 @@ Public Class clsCenyStav1
 					tozZoz = True
 					SDPH = sDPH_Najl
 				End If
-				PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Karta.Katalog.DphSadzba, eCharakterCeny.TrzneCeny, Zaokruhlenie, True)
+				PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Karta.Katalog.DphSadzba, eCharakterCeny.Maloobchodná, Zaokruhlenie, True)
 			End If
 		Else
 			Parametre = Katalog.ParametrePreCeny
@@ -243,7 +243,7 @@ Public Class clsCenyStav1
 					tozZoz = True
 					BezDPH = bezDPH_Najl
 				End If
-				PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.PlatneCeny, Zaokruhlenie, True)
+				PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Veľkoobchodná, Zaokruhlenie, True)
 			Else
 				SDPH = Katalog.NajlepsiaCena
 				sDPH_Najl = DajNajlepsiuCenuSoZlavou(SDPH, org, Katalog)
@@ -251,7 +251,7 @@ Public Class clsCenyStav1
 					tozZoz = True
 					SDPH = sDPH_Najl
 				End If
-				PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.TrzneCeny, Zaokruhlenie, True)
+				PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Maloobchodná, Zaokruhlenie, True)
 			End If
 		End If
 
@@ -311,7 +311,7 @@ Public Class clsCenyStav1
 			' shop's export level change the price.
 			If Organizacia.Hladina > 0 And Organizacia.Hladina < 9 And Organizacia.Hladina <> WebZaznam.KartyExpCena Then
 				Katalog.ParametrePreCeny.CenovaHladina = Organizacia.Hladina
-				Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.DphRucne
+				Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.Nepočítať
 				Katalog.ParametrePreCeny.CenaVypocet = DphVyp
 				Katalog.ParametrePreCeny.OidMenyZaCenu = Nothing
 				existujeNaKarte = True
@@ -324,7 +324,7 @@ Public Class clsCenyStav1
 				' overrides it.
 				If CenovaHladina <> 0 And CenovaHladina <> WebZaznam.KartyExpCena Then
 					Katalog.ParametrePreCeny.CenovaHladina = CenovaHladina
-					Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.DphRucne
+					Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.Nepočítať
 					Katalog.ParametrePreCeny.CenaVypocet = DphVyp
 					Katalog.ParametrePreCeny.OidMenyZaCenu = Nothing
 					existujeNaKarte = True
@@ -345,7 +345,7 @@ Public Class clsCenyStav1
 					tozZoz = True
 					BezDPH = bezDPH_Najl
 				End If
-				PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.PlatneCeny, Zaokruhlenie, True)
+				PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Veľkoobchodná, Zaokruhlenie, True)
 			Else
 				If existujeNaKarte Then
 					If Karta IsNot Nothing AndAlso Karta.Sklad.Neviazany Then
@@ -359,7 +359,7 @@ Public Class clsCenyStav1
 					tozZoz = True
 					SDPH = sDPH_Najl
 				End If
-				PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.TrzneCeny, Zaokruhlenie, True)
+				PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Maloobchodná, Zaokruhlenie, True)
 			End If
 
 			' A customer whose net or gross price equals the catalogue default gets no entry and
@@ -461,17 +461,17 @@ Public Class clsCenyStav1
 		' stay Nothing, and OdberateliaCeny then prices only ZakazniciOZ.
 		If ph.dp.WebObchod.KartyExpCenyOdberatel Then
 			Dim PolozkyCennika As IQueryable(Of tCennikPolozka) = (From o In Uow.Query(Of tCennikPolozka)() _
-				Where (o.Katalog.WebObchod) AndAlso (o.Katalog.WebObchody.Contains(WebZaznam.Oid.ToString())) AndAlso (o.Cennik.Typ = eDruhCennika.Predajny) _
-					AndAlso ((o.Cennik.Platnost = eVerejnostCennika.Verejny) OrElse ((o.Cennik.Platnost = eVerejnostCennika.Obmedzeny) AndAlso (o.Cennik.DatumOd.Date <= Today) AndAlso (o.Cennik.DatumDo.Date >= Today))))
+				Where (o.Katalog.WebObchod) AndAlso (o.Katalog.WebObchody.Contains(WebZaznam.Oid.ToString())) AndAlso (o.Cennik.Typ = tCennik.eTypCennika.Na_zákazníka) _
+					AndAlso ((o.Cennik.Platnost = tCennik.ePlatnost.Platný) OrElse ((o.Cennik.Platnost = tCennik.ePlatnost.Platný_Od_Do) AndAlso (o.Cennik.DatumOd.Date <= Today) AndAlso (o.Cennik.DatumDo.Date >= Today))))
 			Dim cennikyOrg As IQueryable(Of tCennikOrganizacia) = (From o In Uow.Query(Of tCennikOrganizacia)() _
-				Where (o.Cennik.Typ = eDruhCennika.Predajny) AndAlso ((o.Cennik.Platnost = eVerejnostCennika.Verejny) OrElse _
-					 ((o.Cennik.Platnost = eVerejnostCennika.Obmedzeny) AndAlso (o.Cennik.DatumOd.Date <= Today) AndAlso _
+				Where (o.Cennik.Typ = tCennik.eTypCennika.Na_zákazníka) AndAlso ((o.Cennik.Platnost = tCennik.ePlatnost.Platný) OrElse _
+					 ((o.Cennik.Platnost = tCennik.ePlatnost.Platný_Od_Do) AndAlso (o.Cennik.DatumOd.Date <= Today) AndAlso _
 					(o.Cennik.DatumDo.Date >= Today))))
 
 			Dim OdberateliaCenniky As IQueryable(Of tCennikPolozka) = (From o In Uow.Query(Of tCennikPolozka)()
-				Where (o.Cennik.Typ = eDruhCennika.Nakupny) AndAlso
-					  (((o.Cennik.Platnost = eVerejnostCennika.Verejny) OrElse
-					   ((o.Cennik.Platnost = eVerejnostCennika.Obmedzeny) AndAlso (o.Cennik.DatumOd.Date <= Today) AndAlso
+				Where (o.Cennik.Typ = tCennik.eTypCennika.Nakupny) AndAlso
+					  (((o.Cennik.Platnost = tCennik.ePlatnost.Platný) OrElse
+					   ((o.Cennik.Platnost = tCennik.ePlatnost.Platný_Od_Do) AndAlso (o.Cennik.DatumOd.Date <= Today) AndAlso
 						(o.Cennik.DatumDo.Date >= Today))) AndAlso (o.Katalog.WebObchod) AndAlso (o.Katalog.WebObchody.Contains(WebZaznam.Oid.ToString()))))
 
 			Dim JoinKZ = (From p In PolozkyCennika Select New With {Key .cennik = p.Cennik.Oid, .katalog = p.Katalog.Oid}).ToList()

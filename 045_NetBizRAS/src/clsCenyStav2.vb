@@ -190,7 +190,7 @@ Public Class clsCenyStav2
             Karta.ParametrePreCeny.OidOrganizacie = org.Oid
             Karta.ParametrePreCeny.CenovaHladina = VratHladinu(org)
             Karta.ParametrePreCeny.OidMenyZaCenu = Guid.Empty
-            If Karta.ParametrePreCeny.CenaVypocet = eDphVypocet.BezDph Then
+            If Karta.ParametrePreCeny.CenaVypocet = eDphVypocet.Zdola Then
                 BezDPH = ph.DajNajlepsiuCenu(Karta, True, False)
                 BezDphToz = DajNajlepsiuCenuSoZlavou(BezDPH, org, Katalog)
                 If BezDPH <> BezDphToz Then
@@ -212,7 +212,7 @@ Public Class clsCenyStav2
             Katalog.ParametrePreCeny.OidOrganizacie = org.Oid
             Katalog.ParametrePreCeny.CenovaHladina = VratHladinu(org)
             Katalog.ParametrePreCeny.OidMenyZaCenu = Guid.Empty
-            If Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.BezDph Then
+            If Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.Zdola Then
                 BezDPH = ph.DajNajlepsiuCenu(Katalog, True, False)
                 BezDphToz = DajNajlepsiuCenuSoZlavou(BezDPH, org, Katalog)
                 If BezDPH <> BezDphToz Then
@@ -286,9 +286,9 @@ Public Class clsCenyStav2
             ' The customer's own level is used only when it is defined, lies below NT and differs
             ' from the shop's default level. Otherwise the price stays at the original level and
             ' is not read again.
-            If org.Hladina > eCenoveHladiny.Nedefinovana And org.Hladina < eCenoveHladiny.NT And org.Hladina <> WebZaznam.KartyExpCena Then
+            If org.Hladina > eCenoveHladiny.Žiadna_cena And org.Hladina < eCenoveHladiny.Nákupná_cena And org.Hladina <> WebZaznam.KartyExpCena Then
                 oKatalog.ParametrePreCeny.CenovaHladina = org.Hladina
-                oKatalog.ParametrePreCeny.CenaVypocet = eDphVypocet.SDph
+                oKatalog.ParametrePreCeny.CenaVypocet = eDphVypocet.Zhora
                 oKatalog.ParametrePreCeny.CenaVypocet = vypocet
                 oKatalog.ParametrePreCeny.OidMenyZaCenu = Nothing
                 zihnalCenuPodlaZlavyTOZ = True
@@ -301,14 +301,14 @@ Public Class clsCenyStav2
                 Dim zlavaTOZ As eCenovaHladina = TovarovoOdbZlavy.Where(Function(z) z.Organizacia = org.Oid).Select(Function(z) z.Hladina).FirstOrDefault
                 If zlavaTOZ <> 0 And zlavaTOZ <> WebZaznam.KartyExpCena Then
                     oKatalog.ParametrePreCeny.CenovaHladina = zlavaTOZ
-                    oKatalog.ParametrePreCeny.CenaVypocet = eDphVypocet.SDph
+                    oKatalog.ParametrePreCeny.CenaVypocet = eDphVypocet.Zhora
                     oKatalog.ParametrePreCeny.CenaVypocet = vypocet
                     oKatalog.ParametrePreCeny.OidMenyZaCenu = Nothing
                     zihnalCenuPodlaZlavyTOZ = True
                 End If
             End If
 
-            If oKatalog.ParametrePreCeny.CenaVypocet = eDphVypocet.BezDph Then
+            If oKatalog.ParametrePreCeny.CenaVypocet = eDphVypocet.Zdola Then
                 ' The best price is read again only when the level was changed above. Otherwise
                 ' the incoming standard price is the starting point.
                 If zihnalCenuPodlaZlavyTOZ Then
@@ -440,7 +440,7 @@ Public Class clsCenyStav2
         ' A customer qualifies if they have a document discount, group discounts, or a defined
         ' level other than the shop default, and are enabled for this shop.
         Dim Data = From o In Uow.Query(Of tOrganizacia)() Where (o.OdberatelskaZlava <> 0D Or o.ZlavyNaTovaroveSkupiny.Count > 0 Or
-                   (o.AkaCena > eAkaCenaOP.Nedefinovana And o.AkaCena < eAkaCenaOP.NT And o.AkaCena <> WebZaznam.KartyExpCena)) And
+                   (o.AkaCena > eAkaCenaOP.Podľa_typu_dokladu And o.AkaCena < eAkaCenaOP.Nákupná And o.AkaCena <> WebZaznam.KartyExpCena)) And
                    o.WebObchod And o.WebObchody.Contains(WebZaznam.Oid.ToString())
         ZakazniciOZ = Data.Select(Function(o) New clsOrganizacia With {.Oid = o.Oid, .ICO = o.ICO, .Zlava = o.OdberatelskaZlava, .Hladina = o.AkaCena}).ToList
         ' When individual price lists are not exported, ZakazniciKatalogy, ZoznamKatalog, Cenniky,
@@ -451,14 +451,14 @@ Public Class clsCenyStav2
         ' A price list counts when Platnost is 2, or when Platnost is 3 and today falls within
         ' DatumOd to DatumDo, both days included.
         Dim DataKat = From cei As tCennikPolozka In Uow.Query(Of tCennikPolozka)() Where cei.Katalog.WebObchod And cei.Katalog.WebObchody.Contains(WebZaznam.Oid.ToString()) And
-                      cei.Cennik.Typ = eTypCennika.Karty And
+                      cei.Cennik.Typ = tCennik.eTypCennika.Na_zákazníka And
                       (cei.Cennik.Platnost = 2 Or (cei.Cennik.Platnost = 3 And cei.Cennik.DatumOd.Date <= Today And cei.Cennik.DatumDo.Date >= Today))
 
         Dim DataCen = From cei As tCennikOrganizacia In Uow.Query(Of tCennikOrganizacia)() Where
-                      (cei.Cennik.Typ = eTypCennika.Karty) And
+                      (cei.Cennik.Typ = tCennik.eTypCennika.Na_zákazníka) And
                       (cei.Cennik.Platnost = 2 Or (cei.Cennik.Platnost = 3 And cei.Cennik.DatumOd.Date <= Today And cei.Cennik.DatumDo.Date >= Today))
         Dim DataCen2 = From cei As tCennikPolozka In Uow.Query(Of tCennikPolozka)() Where cei.Katalog.WebObchod And cei.Katalog.WebObchody.Contains(WebZaznam.Oid.ToString()) And
-                       (cei.Cennik.Typ = eTypCennika.OD) And
+                       (cei.Cennik.Typ = tCennik.eTypCennika.Nakupny) And
                        (cei.Cennik.Platnost = 2 Or (cei.Cennik.Platnost = 3 And cei.Cennik.DatumOd.Date <= Today And cei.Cennik.DatumDo.Date >= Today))
 
         Dim DataKatOrg = (From p As tCennikPolozka In DataKat
