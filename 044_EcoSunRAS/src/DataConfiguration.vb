@@ -32,6 +32,10 @@ Public Class DataConfiguration : Inherits ObneDor.Fw.Data.NastaveniaCS
     Public Property KonverziaKodovania As Integer
     Public Property ApiAuthenticationToken As String
 
+    ''' <summary> Holds nothing to release: the settings are read from their file and kept as plain values. </summary>
+    Public Sub Dispose()
+    End Sub
+
     Public Overrides Property Server As String
         Get
             Return MyBase.Server

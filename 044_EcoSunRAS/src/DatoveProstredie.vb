@@ -129,7 +129,7 @@ Public Class DatoveProstredie
         End Get
     End Property
 
-    Public ReadOnly Property CenaVypocet As Object = eDphVypocet.SpracovanieDokumentu
+    Public ReadOnly Property CenaVypocet As Object = eDphVypocet.Zhora
 
     Private _aplikaciaData As AplikaciaDataEcosun
     Private ReadOnly Property AplikaciaData As AplikaciaDataEcosun

@@ -310,7 +310,7 @@ Public Class OfferHelper
 
     If itm.UnitPrice = 0 And Not itm.UnitPriceVAT = 0 And IsEmpty(c.DocumentType) Then
       ' vlozit dvera s bezdph položkami, nie projekty
-      pol.DokladFenrevel.DphVypocet = eDphVypocet.Dole
+      pol.DokladFenrevel.DphVypocet = eDphVypocet.Zdola
     End If
     ' *******************************************
     ' ***** ceny
@@ -320,10 +320,10 @@ Public Class OfferHelper
       pol.CmCenaBezDph = itm.UnitPrice
       pol.CmCenaDph = itm.UnitPriceVAT
       If itm.UnitPrice = 0 Then
-        PrepoctyOasis.VypocitajCenyZhora(pol.CmCenaBezDph, pol.CmCenaDph, pol.DphSadzba, eCharakterCeny.Default_Input, 999, False)
+        PrepoctyOasis.VypocitajCenyZhora(pol.CmCenaBezDph, pol.CmCenaDph, pol.DphSadzba, eCharakterCeny.Maloobchodná, 999, False)
       End If
       If itm.UnitPriceVAT = 0 Then
-        PrepoctyOasis.VypocitajCenyZdola(pol.CmCenaBezDph, pol.CmCenaDph, pol.DphSadzba, eCharakterCeny.Default_Osetrenie_Null, 999, False)
+        PrepoctyOasis.VypocitajCenyZdola(pol.CmCenaBezDph, pol.CmCenaDph, pol.DphSadzba, eCharakterCeny.Veľkoobchodná, 999, False)
       End If
       ' Conversion to the home currency runs only with a known rate. With Kurz 0, only the
       ' foreign-currency prices are set.
@@ -334,10 +334,10 @@ Public Class OfferHelper
       pol.CenaBezDph = itm.UnitPrice
       pol.CenaDph = itm.UnitPriceVAT
       If itm.UnitPrice = 0 Then
-        PrepoctyOasis.VypocitajCenyZhora(pol.CenaBezDph, pol.CenaDph, pol.DphSadzba, eCharakterCeny.Default_Input, 999, False)
+        PrepoctyOasis.VypocitajCenyZhora(pol.CenaBezDph, pol.CenaDph, pol.DphSadzba, eCharakterCeny.Maloobchodná, 999, False)
       End If
       If itm.UnitPriceVAT = 0 Then
-        PrepoctyOasis.VypocitajCenyZdola(pol.CenaBezDph, pol.CenaDph, pol.DphSadzba, eCharakterCeny.Default_Osetrenie_Null, 999, False)
+        PrepoctyOasis.VypocitajCenyZdola(pol.CenaBezDph, pol.CenaDph, pol.DphSadzba, eCharakterCeny.Veľkoobchodná, 999, False)
       End If
     End If
 

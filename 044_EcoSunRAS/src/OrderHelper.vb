@@ -553,7 +553,7 @@ Partial Public Class OrderHelper : Inherits DokladHelper
         ' A gross-only price with no document type from the shop switches the whole document
         ' to DPH_ZHORA.
         If itm.UnitPrice = 0 And itm.UnitPriceVAT <> 0 And c.DocumentType.IsEmpty() Then
-            ol.DokladFenrevel.DphVypocet = eDphVypocet.DPH_ZHORA
+            ol.DokladFenrevel.DphVypocet = eDphVypocet.Zhora
         End If
 
         Dim t2 = itm.Comment

@@ -192,12 +192,12 @@ Partial Public Class ProductHelper
 
         ' With Z_bez_dane the discount is applied to the net price and VAT is added afterwards.
         ' Otherwise it is applied to the price with VAT and the net price is worked back.
-        If katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.Z_bez_dane Then
+        If katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.Zdola Then
             CenaBezDph = VypocitajZlavuNaCene(p.Price.PriceNezaok, zlava, Zaokruhlenie)
-            VypocitajCenyZdola(CenaBezDph, CenasDph, katalog.DphSadzba, eCharakterCeny.Bezna, Zaokruhlenie, True)
+            VypocitajCenyZdola(CenaBezDph, CenasDph, katalog.DphSadzba, eCharakterCeny.Veľkoobchodná, Zaokruhlenie, True)
         Else
             CenasDph = VypocitajZlavuNaCene(p.Price.PriceVATNezaok, zlava, Zaokruhlenie)
-            VypocitajCenyZhora(CenaBezDph, CenasDph, katalog.DphSadzba, eCharakterCeny.ZobrazovaciaZDphBezna, Zaokruhlenie, True)
+            VypocitajCenyZhora(CenaBezDph, CenasDph, katalog.DphSadzba, eCharakterCeny.Maloobchodná, Zaokruhlenie, True)
         End If
 
         ' PriceLevel carries the discount percentage, so a 20 % discount is exported with
@@ -249,7 +249,7 @@ Partial Public Class ProductHelper
                 zakCena.SkladNeviazany = True
                 ' In DoWebNajlepsiaZlava mode the best price is taken as VAT-inclusive and the net
                 ' price is derived from it. Otherwise it is the net price and VAT is added.
-                If dp.CenaVypocet = eDphVypocet.DoWebNajlepsiaZlava Then
+                If dp.CenaVypocet = eDphVypocet.Zhora Then
                     CenasDph = DajNajlepsiuCenu(karta)
                     CenaBezDph = DajNajlepsiuCenu2(katalog.DphSadzba, CenasDph)
                 Else
@@ -268,7 +268,7 @@ Partial Public Class ProductHelper
                     }
             Else
                 zakCena.SkladNeviazany = False
-                If dp.CenaVypocet = eDphVypocet.DoWebNajlepsiaZlava Then
+                If dp.CenaVypocet = eDphVypocet.Zhora Then
                     CenasDph = DajNajlepsiuCenu(katalog)
                     CenaBezDph = DajNajlepsiuCenu2(katalog.DphSadzba, CenasDph)
                 Else
@@ -296,21 +296,21 @@ Partial Public Class ProductHelper
     Private Function DajPrirazku(karta As tKarta) As Decimal
         Dim prir = 0.00D
         Select Case karta.ParametrePreCeny.CenovaHladina
-            Case eCenoveHladiny.Hladina_1
+            Case eCenoveHladiny.Cena_1
                 prir = karta.HodnotaPrirazky1
-            Case eCenoveHladiny.Hladina_2
+            Case eCenoveHladiny.Cena_2
                 prir = karta.HodnotaPrirazky2
-            Case eCenoveHladiny.Hladina_3
+            Case eCenoveHladiny.Cena_3
                 prir = karta.HodnotaPrirazky3
-            Case eCenoveHladiny.Hladina_4
+            Case eCenoveHladiny.Cena_4
                 prir = karta.HodnotaPrirazky4
-            Case eCenoveHladiny.Hladina_5
+            Case eCenoveHladiny.Cena_5
                 prir = karta.HodnotaPrirazky5
-            Case eCenoveHladiny.Hladina_6
+            Case eCenoveHladiny.Cena_6
                 prir = karta.HodnotaPrirazky6
-            Case eCenoveHladiny.Hladina_7
+            Case eCenoveHladiny.Cena_7
                 prir = karta.HodnotaPrirazky7
-            Case eCenoveHladiny.Hladina_8
+            Case eCenoveHladiny.Cena_8
                 prir = karta.HodnotaPrirazky8
         End Select
 
@@ -322,21 +322,21 @@ Partial Public Class ProductHelper
     Private Function DajPrirazku(karta As tKatalog) As Decimal
         Dim prir = 0.00D
         Select Case karta.ParametrePreCeny.CenovaHladina
-            Case eCenoveHladiny.Hladina_1
+            Case eCenoveHladiny.Cena_1
                 prir = karta.HodnotaPrirazky1
-            Case eCenoveHladiny.Hladina_2
+            Case eCenoveHladiny.Cena_2
                 prir = karta.HodnotaPrirazky2
-            Case eCenoveHladiny.Hladina_3
+            Case eCenoveHladiny.Cena_3
                 prir = karta.HodnotaPrirazky3
-            Case eCenoveHladiny.Hladina_4
+            Case eCenoveHladiny.Cena_4
                 prir = karta.HodnotaPrirazky4
-            Case eCenoveHladiny.Hladina_5
+            Case eCenoveHladiny.Cena_5
                 prir = karta.HodnotaPrirazky5
-            Case eCenoveHladiny.Hladina_6
+            Case eCenoveHladiny.Cena_6
                 prir = karta.HodnotaPrirazky6
-            Case eCenoveHladiny.Hladina_7
+            Case eCenoveHladiny.Cena_7
                 prir = karta.HodnotaPrirazky7
-            Case eCenoveHladiny.Hladina_8
+            Case eCenoveHladiny.Cena_8
                 prir = karta.HodnotaPrirazky8
         End Select
 
@@ -412,10 +412,10 @@ Partial Public Class ProductHelper
     ''' </summary>
     Private Function DajNajlepsiuCenu2(DphSadzba As tDphSadzba, cena As Decimal) As Decimal
         Dim SDph As Decimal = 0D
-        If dp.CenaVypocet = eDphVypocet.DoWebNajlepsiaZlava Then
-            VypocitajCenyZhora(SDph, cena, DphSadzba, eCharakterCeny.ZobrazovaciaZDphBezna, Zaokruhlenie, True)
+        If dp.CenaVypocet = eDphVypocet.Zhora Then
+            VypocitajCenyZhora(SDph, cena, DphSadzba, eCharakterCeny.Maloobchodná, Zaokruhlenie, True)
         Else
-            VypocitajCenyZdola(cena, SDph, DphSadzba, eCharakterCeny.Bezna, Zaokruhlenie, True)
+            VypocitajCenyZdola(cena, SDph, DphSadzba, eCharakterCeny.Veľkoobchodná, Zaokruhlenie, True)
         End If
         Return SDph
     End Function
@@ -493,29 +493,29 @@ Partial Public Class ProductHelper
             ' occurs in KartyExpCeny, and it is not the base level. For example, "135" with base
             ' Hladina_1 yields levels 3 and 5, ascending. Contains matches anywhere, so separators
             ' are ignored.
-            If .CharakterCeny1 <> eCharakterCeny.NeviazanaCena And expCeny.Contains("1") And zakladna <> eCenoveHladiny.Hladina_1 Then
-                zoznam.Add(eCenoveHladiny.Hladina_1)
+            If .CharakterCeny1 <> eCharakterCeny.Nepoužívať And expCeny.Contains("1") And zakladna <> eCenoveHladiny.Cena_1 Then
+                zoznam.Add(eCenoveHladiny.Cena_1)
             End If
-            If .CharakterCeny2 <> eCharakterCeny.NeviazanaCena And expCeny.Contains("2") And zakladna <> eCenoveHladiny.Hladina_2 Then
-                zoznam.Add(eCenoveHladiny.Hladina_2)
+            If .CharakterCeny2 <> eCharakterCeny.Nepoužívať And expCeny.Contains("2") And zakladna <> eCenoveHladiny.Cena_2 Then
+                zoznam.Add(eCenoveHladiny.Cena_2)
             End If
-            If .CharakterCeny3 <> eCharakterCeny.NeviazanaCena And expCeny.Contains("3") And zakladna <> eCenoveHladiny.Hladina_3 Then
-                zoznam.Add(eCenoveHladiny.Hladina_3)
+            If .CharakterCeny3 <> eCharakterCeny.Nepoužívať And expCeny.Contains("3") And zakladna <> eCenoveHladiny.Cena_3 Then
+                zoznam.Add(eCenoveHladiny.Cena_3)
             End If
-            If .CharakterCeny4 <> eCharakterCeny.NeviazanaCena And expCeny.Contains("4") And zakladna <> eCenoveHladiny.Hladina_4 Then
-                zoznam.Add(eCenoveHladiny.Hladina_4)
+            If .CharakterCeny4 <> eCharakterCeny.Nepoužívať And expCeny.Contains("4") And zakladna <> eCenoveHladiny.Cena_4 Then
+                zoznam.Add(eCenoveHladiny.Cena_4)
             End If
-            If .CharakterCeny5 <> eCharakterCeny.NeviazanaCena And expCeny.Contains("5") And zakladna <> eCenoveHladiny.Hladina_5 Then
-                zoznam.Add(eCenoveHladiny.Hladina_5)
+            If .CharakterCeny5 <> eCharakterCeny.Nepoužívať And expCeny.Contains("5") And zakladna <> eCenoveHladiny.Cena_5 Then
+                zoznam.Add(eCenoveHladiny.Cena_5)
             End If
-            If .CharakterCeny6 <> eCharakterCeny.NeviazanaCena And expCeny.Contains("6") And zakladna <> eCenoveHladiny.Hladina_6 Then
-                zoznam.Add(eCenoveHladiny.Hladina_6)
+            If .CharakterCeny6 <> eCharakterCeny.Nepoužívať And expCeny.Contains("6") And zakladna <> eCenoveHladiny.Cena_6 Then
+                zoznam.Add(eCenoveHladiny.Cena_6)
             End If
-            If .CharakterCeny7 <> eCharakterCeny.NeviazanaCena And expCeny.Contains("7") And zakladna <> eCenoveHladiny.Hladina_7 Then
-                zoznam.Add(eCenoveHladiny.Hladina_7)
+            If .CharakterCeny7 <> eCharakterCeny.Nepoužívať And expCeny.Contains("7") And zakladna <> eCenoveHladiny.Cena_7 Then
+                zoznam.Add(eCenoveHladiny.Cena_7)
             End If
-            If .CharakterCeny8 <> eCharakterCeny.NeviazanaCena And expCeny.Contains("8") And zakladna <> eCenoveHladiny.Hladina_8 Then
-                zoznam.Add(eCenoveHladiny.Hladina_8)
+            If .CharakterCeny8 <> eCharakterCeny.Nepoužívať And expCeny.Contains("8") And zakladna <> eCenoveHladiny.Cena_8 Then
+                zoznam.Add(eCenoveHladiny.Cena_8)
             End If
         End With
 

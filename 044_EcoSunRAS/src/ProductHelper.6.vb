@@ -38,20 +38,20 @@ Partial Public Class ProductHelper
         s.PossibleToProduce = pocet
     End Sub
     Private Sub NaplnZoznamKategorii(zoznamKategorii As ICollection(Of Guid), katalog As tKatalog)
-        If String.IsNullOrEmpty(katalog.StromKategoriiOid) Then Exit Sub
+        If String.IsNullOrEmpty(katalog.CheckedOid) Then Exit Sub
 
         ' Every entry must be a GUID, because Guid.Parse throws on anything else. The filter
         ' version below skips such entries instead.
-        Dim pom() As String = katalog.StromKategoriiOid.Split(";"c)
+        Dim pom() As String = katalog.CheckedOid.Split(";"c)
         For Each s As String In pom
             zoznamKategorii.Add(Guid.Parse(s))
         Next
     End Sub
     Private Sub NaplnZoznamFilterKategorii(zoznamKategorii As ICollection(Of Guid), zoznamFilterKategorii As ICollection(Of ProductFilterCategory), katalog As tKatalog)
-        If String.IsNullOrEmpty(katalog.StromKategoriiOid) Then Exit Sub
+        If String.IsNullOrEmpty(katalog.CheckedOid) Then Exit Sub
 
         Dim oid As Guid
-        Dim pom() As String = katalog.StromKategoriiOid.Split(";"c)
+        Dim pom() As String = katalog.CheckedOid.Split(";"c)
         For Each s As String In pom
             If Not Guid.TryParse(s, oid) Then Continue For
             ' If the key is not found, strom is Nothing and JeFilter returns False, so the oid

@@ -410,8 +410,8 @@ Public Class ProductHelperV1
     Private Sub NaplnZoznamKategorii(zoznamKategorii As ICollection(Of Guid), katalog As tKatalog)
         ' Categories are stored as GUID text separated by semicolons. Each part must parse,
         ' otherwise Guid.Parse throws and the product load fails.
-        If String.IsNullOrEmpty(katalog.StromKategoriiOid) Then Exit Sub
-        Dim l() As String = katalog.StromKategoriiOid.Split(";"c)
+        If String.IsNullOrEmpty(katalog.CheckedOid) Then Exit Sub
+        Dim l() As String = katalog.CheckedOid.Split(";"c)
         For Each k As String In l
             zoznamKategorii.Add(Guid.Parse(k))
         Next
@@ -453,7 +453,7 @@ Public Class ProductHelperV1
     ''' </summary>
     Private Function DajNajlepsiuCenuBezDPH(DphSadzba As tDphSadzba, sdph As Decimal) As Decimal
         Dim bdph As Decimal = 0
-        PrepoctyOasis.VypocitajCenyZhora(bdph, sdph, DphSadzba, eCharakterCeny.Verejna, eZaokruhlenie.Normalne, False)
+        PrepoctyOasis.VypocitajCenyZhora(bdph, sdph, DphSadzba, eCharakterCeny.Maloobchodná, eZaokruhlenie.Normalne, False)
         Return bdph
     End Function
 

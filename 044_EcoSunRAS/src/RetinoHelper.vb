@@ -455,7 +455,7 @@ Public Class RetinoHelper
 		nastavCenuPolozky.Invoke()
 		' The gross price is applied again after the net price is derived, so it is the value
 		' left on the line.
-		PrepoctyOasis.VypocitajCenyZhora(pol.CenaBezDph, pol.CenaDph, dphSadzba, eCharakterCeny.PredajnaSDph, eZaokruhlenie.NaDveDesatinneMiesta, False)
+		PrepoctyOasis.VypocitajCenyZhora(pol.CenaBezDph, pol.CenaDph, dphSadzba, eCharakterCeny.Maloobchodná, eZaokruhlenie.NaDveDesatinneMiesta, False)
 		nastavCenuPolozky.Invoke()
 		If pol.MJ IsNot pol.Katalog.MJ AndAlso pol.MJPV IsNot Nothing Then pol.Cena_mj = pol.MJPV.PrepocitajMJ(pol.CenaBezDph, False)
 		' Returned quantities are stored as negative issues: amount 2 gives -2.

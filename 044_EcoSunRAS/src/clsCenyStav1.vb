@@ -129,7 +129,7 @@ Public Class clsCenyStav1
         Dim SDPHold As Decimal = SDPH
         Dim Vrat As New List(Of clsOdberatelCena)
         Dim HladinaPovodna As eCenoveHladiny = Katalog.ParametrePreCeny.CenovaHladina
-        Dim HladinaPovodnaKarta As eCenoveHladiny = eCenoveHladiny.Hladina1
+        Dim HladinaPovodnaKarta As eCenoveHladiny = eCenoveHladiny.Cena_1
         If Karta IsNot Nothing Then
             HladinaPovodnaKarta = Karta.ParametrePreCeny.CenovaHladina
         End If
@@ -208,14 +208,14 @@ Public Class clsCenyStav1
             Karta.ParametrePreCeny.OidMenyZaCenu = Nothing
             ' For a net-based best price the gross is derived from the net, otherwise the net from
             ' the gross.
-            If Karta.ParametrePreCeny.CenaVypocet = eDphVypocet.NajlepsiaCenaBezDPH Then
+            If Karta.ParametrePreCeny.CenaVypocet = eDphVypocet.Zdola Then
                 BezDPH = Karta.NajlepsiaCena
                 If WebZaznam.KartyExpCenyOdberatelZlavy Then BezDPH = DajNajlepsiuCenuSoZlavou(BezDPH, org, Katalog)
-                PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Karta.Katalog.DphSadzba, eCharakterCeny.Zakladny, Zaokruhlenie, True)
+                PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Karta.Katalog.DphSadzba, eCharakterCeny.Veľkoobchodná, Zaokruhlenie, True)
             Else
                 SDPH = Karta.NajlepsiaCena
                 If WebZaznam.KartyExpCenyOdberatelZlavy Then SDPH = DajNajlepsiuCenuSoZlavou(SDPH, org, Katalog)
-                PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Karta.Katalog.DphSadzba, eCharakterCeny.Zukratok8, Zaokruhlenie, True)
+                PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Karta.Katalog.DphSadzba, eCharakterCeny.Maloobchodná, Zaokruhlenie, True)
 
             End If
         Else
@@ -225,14 +225,14 @@ Public Class clsCenyStav1
             Katalog.ParametrePreCeny.CenovaHladina = VratHladinu(org)
 
             Katalog.ParametrePreCeny.OidMenyZaCenu = Nothing
-            If Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.NajlepsiaCenaBezDPH Then
+            If Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.Zdola Then
                 BezDPH = Katalog.NajlepsiaCena
                 If WebZaznam.KartyExpCenyOdberatelZlavy Then BezDPH = DajNajlepsiuCenuSoZlavou(BezDPH, org, Katalog)
-                PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Zakladny, Zaokruhlenie, True)
+                PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Veľkoobchodná, Zaokruhlenie, True)
             Else
                 SDPH = Katalog.NajlepsiaCena
                 If WebZaznam.KartyExpCenyOdberatelZlavy Then SDPH = DajNajlepsiuCenuSoZlavou(SDPH, org, Katalog)
-                PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Zukratok8, Zaokruhlenie, True)
+                PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Maloobchodná, Zaokruhlenie, True)
             End If
         End If
         ' A customer is returned only when both the gross and the net price differ from the
@@ -285,7 +285,7 @@ Public Class clsCenyStav1
             ' already at that level.
             If Hladina <> 0 And Hladina <> WebZaznam.KartyExpCena Then
                 Katalog.ParametrePreCeny.CenovaHladina = Hladina
-                Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.SDPH
+                Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.Zhora
                 Katalog.ParametrePreCeny.CenaVypocet = vypocet
                 Katalog.ParametrePreCeny.OidMenyZaCenu = Nothing
                 BolaIcUplatnena = True
@@ -302,7 +302,7 @@ Public Class clsCenyStav1
                 BolaIcUplatnena = True
             End If
 
-            If Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.NajlepsiaCenaBezDPH Then
+            If Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.Zdola Then
                 If BolaIcUplatnena Then
                     If Karta IsNot Nothing AndAlso Karta.Sklad.Neviazany Then
                         BezDPH = Karta.NajlepsiaCena
@@ -337,7 +337,7 @@ Public Class clsCenyStav1
 
                     BezDPH = If(cenaMOZ >= cenapreOZ, cenapreOZ, cenaMOZ)
                 End If
-                PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Zakladny, Zaokruhlenie, True)
+                PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Veľkoobchodná, Zaokruhlenie, True)
             Else
                 If BolaIcUplatnena Then
                     If Karta IsNot Nothing AndAlso Karta.Sklad.Neviazany Then
@@ -367,7 +367,7 @@ Public Class clsCenyStav1
 
                     SDPH = If(cenapreMOZ >= cenapreOZ, cenapreOZ, cenapreMOZ)
                 End If
-                PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Zukratok8, Zaokruhlenie, True)
+                PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Maloobchodná, Zaokruhlenie, True)
             End If
 
             ' Same rule as for price-list customers: both prices must differ from the standard

@@ -145,7 +145,7 @@ Public Class clsCenyStav2
         Dim Vrat As New List(Of clsOdberatelCena)
 
         Dim HladinaPovodna As eCenoveHladiny = Katalog.ParametrePreCeny.CenovaHladina
-        Dim HladinaPovodnaKarta As eCenoveHladiny = eCenoveHladiny.KolonkaCennika1
+        Dim HladinaPovodnaKarta As eCenoveHladiny = eCenoveHladiny.Cena_1
         If Karta IsNot Nothing Then HladinaPovodnaKarta = Karta.ParametrePreCeny.CenovaHladina
 
         ' In this mode discount customers and price-list customers go through the discount path
@@ -245,18 +245,18 @@ Public Class clsCenyStav2
 
             ' CenaVypocet decides which price is primary. The best price is computed for that
             ' side, then the other side is recalculated with the item's VAT rate.
-            If Karta.ParametrePreCeny.CenaVypocet = eDphVypocet.CenaBezDph Then
+            If Karta.ParametrePreCeny.CenaVypocet = eDphVypocet.Zdola Then
                 BezDPH = ph.DajNajlepsiuCenu(Karta)
                 If WebZaznam.KartyExpCenyOdberatelZlavy Then
                     BezDPH = DajNajlepsiuCenuSoZlavou(BezDPH, org, Katalog, False, False)
                 End If
-                PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Karta.Katalog.DphSadzba, eCharakterCeny.PlatnaCena, Zaokruhlenie, True)
+                PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Karta.Katalog.DphSadzba, eCharakterCeny.Veľkoobchodná, Zaokruhlenie, True)
             Else
                 SDPH = ph.DajNajlepsiuCenu(Karta)
                 If WebZaznam.KartyExpCenyOdberatelZlavy Then
                     SDPH = DajNajlepsiuCenuSoZlavou(SDPH, org, Katalog, False, False)
                 End If
-                PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Karta.Katalog.DphSadzba, eCharakterCeny.CenaSDph, Zaokruhlenie, True)
+                PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Karta.Katalog.DphSadzba, eCharakterCeny.Maloobchodná, Zaokruhlenie, True)
             End If
         Else
             cpold = Katalog.ParametrePreCeny
@@ -266,18 +266,18 @@ Public Class clsCenyStav2
             Katalog.ParametrePreCeny.CenovaHladina = VratHladinu(org)
             Katalog.ParametrePreCeny.OidMenyZaCenu = Nothing
 
-            If Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.CenaBezDph Then
+            If Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.Zdola Then
                 BezDPH = ph.DajNajlepsiuCenu(Katalog)
                 If WebZaznam.KartyExpCenyOdberatelZlavy Then
                     BezDPH = DajNajlepsiuCenuSoZlavou(BezDPH, org, Katalog, False, False)
                 End If
-                PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.PlatnaCena, Zaokruhlenie, True)
+                PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Veľkoobchodná, Zaokruhlenie, True)
             Else
                 SDPH = ph.DajNajlepsiuCenu(Katalog)
                 If WebZaznam.KartyExpCenyOdberatelZlavy Then
                     SDPH = DajNajlepsiuCenuSoZlavou(SDPH, org, Katalog, False, False)
                 End If
-                PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.CenaSDph, Zaokruhlenie, True)
+                PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Maloobchodná, Zaokruhlenie, True)
             End If
         End If
 
@@ -348,7 +348,7 @@ Public Class clsCenyStav2
             If cenovahladinakatalog <> eCenovaHladina.CenaNeodstupnovana Then
                 If cenovahladinakatalog <> WebZaznam.KartyExpCena Then
                     Katalog.ParametrePreCeny.CenovaHladina = cenovahladinakatalog
-                    Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.CenaSDph
+                    Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.Zhora
                     Katalog.ParametrePreCeny.CenaVypocet = altevnej
                     Katalog.ParametrePreCeny.OidMenyZaCenu = Nothing
                     b = True
@@ -369,7 +369,7 @@ Public Class clsCenyStav2
                 End If
             End If
 
-            If Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.CenaBezDph Then
+            If Katalog.ParametrePreCeny.CenaVypocet = eDphVypocet.Zdola Then
                 If b Then
                     If Karta IsNot Nothing AndAlso Karta.Sklad.Neviazany Then
                         BezDPH = ph.DajNajlepsiuCenu(Karta)
@@ -409,7 +409,7 @@ Public Class clsCenyStav2
                 End If
 
 
-                PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.PlatnaCena, Zaokruhlenie, True)
+                PrepoctyOasis.VypocitajCenyZdola(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Veľkoobchodná, Zaokruhlenie, True)
             Else
                 If b Then
                     If Karta IsNot Nothing AndAlso Karta.Sklad.Neviazany Then
@@ -444,7 +444,7 @@ Public Class clsCenyStav2
 
                     SDPH = If(Decimal.Compare(zpriamejAktualny, blizprimavej) < 0, zpriamejAktualny, blizprimavej)
                 End If
-                PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.CenaSDph, Zaokruhlenie, True)
+                PrepoctyOasis.VypocitajCenyZhora(BezDPH, SDPH, Katalog.DphSadzba, eCharakterCeny.Maloobchodná, Zaokruhlenie, True)
             End If
 
             ' A customer is listed only when both the gross and the net price differ from the
@@ -636,7 +636,7 @@ Public Class clsCenyStav2
     ''' </summary>
     Private Function VratHladinu(pOrganizacia As clsOrganizacia) As eCenoveHladiny
 
-        If pOrganizacia.Hladina < eAkaCenaOP.CenaHladina1 OrElse pOrganizacia.Hladina > eAkaCenaOP.CenaHladina8 Then
+        If pOrganizacia.Hladina < eAkaCenaOP.Cena_1 OrElse pOrganizacia.Hladina > eAkaCenaOP.Cena_8 Then
             Return WebZaznam.KartyExpCena
         Else
             Return pOrganizacia.Hladina
