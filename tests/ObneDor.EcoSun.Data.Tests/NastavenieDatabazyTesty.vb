@@ -16,6 +16,7 @@ Partial Public Class NastavenieDatabazyTesty
     ' the year (its row and its own tables) and the data version.
     <Theory>
     <InlineData(eXPOProviders.SQLite)>
+    <InlineData(eXPOProviders.MySQL)>
     Public Sub NoveProstredieDostaneDatabazuEcoSun(provider As eXPOProviders)
         Using server = If(provider = eXPOProviders.SQLite, Nothing, If(provider = eXPOProviders.MySQL, ServerDatabazy.MariaDb(), ServerDatabazy.PostgreSql())),
               p As New EcoSunProstredie(provider, server)

@@ -1,9 +1,8 @@
 ' The set-up cases that do not pass yet (out of the test build, t041c item group): the second start on SQLite
-' (the code lists come back filled: EUR is "euro" again) and the new environment on MariaDB/PostgreSQL servers.
+' (the code lists come back filled: EUR is "euro" again) and the new environment on a PostgreSQL server.
 Partial Public Class NastavenieDatabazyTesty
 
     <Theory>
-    <InlineData(eXPOProviders.MySQL)>
     <InlineData(eXPOProviders.PostgreSQL)>
     Public Sub NoveProstredieDostaneDatabazuEcoSunNaServeri(provider As eXPOProviders)
         NoveProstredieDostaneDatabazuEcoSun(provider)

@@ -284,22 +284,22 @@ namespace DevExpress.Xpo.DB
                 if (AutoCreateOption == AutoCreateOption.SchemaAlreadyExists) return UpdateSchemaResult.SchemaExists;
                 OpenConnection();
                 var existing = new HashSet<string>(GetStorageTablesList(false), StringComparer.OrdinalIgnoreCase);
-                if (dontCreateIfFirstTableNotExist && !existing.Contains(tables[0].Name)) return UpdateSchemaResult.FirstTableNotExists;
+                if (dontCreateIfFirstTableNotExist && !existing.Contains(ComposeSafeTableName(tables[0].Name))) return UpdateSchemaResult.FirstTableNotExists;
                 foreach (var t in tables)
                 {
                     if (t.IsView) continue;
-                    if (!existing.Contains(t.Name))
+                    if (!existing.Contains(ComposeSafeTableName(t.Name)))
                     {
                         if (!CanCreateSchema) throw new SchemaCorrectionNeededException("Table '" + t.Name + "' is missing");
                         CreateTable(t);
                         foreach (var idx in t.Indexes) CreateIndex(t, idx);
-                        existing.Add(t.Name);
+                        existing.Add(ComposeSafeTableName(t.Name));
                         continue;
                     }
                     var stored = GetStorageTables(t.Name).FirstOrDefault();
                     var cols = new HashSet<string>(stored?.Columns.Select(c => c.Name) ?? Enumerable.Empty<string>(), StringComparer.OrdinalIgnoreCase);
                     foreach (var c in t.Columns)
-                        if (!cols.Contains(c.Name))
+                        if (!cols.Contains(ComposeSafeColumnName(c.Name)))
                         {
                             if (!CanCreateSchema) throw new SchemaCorrectionNeededException("Column '" + t.Name + "." + c.Name + "' is missing");
                             CreateColumn(t, c);
@@ -702,8 +702,19 @@ namespace DevExpress.Xpo.DB
         }
         public override string FormatTable(string schema, string tableName) => "`" + tableName + "`";
         public override string FormatColumn(string columnName) => "`" + columnName + "`";
+        /// <summary>MySQL and MariaDB take names of at most 64 characters: a longer one is cut and ended with a hash of the whole name.</summary>
+        public override string ComposeSafeTableName(string tableName) => Shorten(tableName);
+        public override string ComposeSafeColumnName(string columnName) => Shorten(columnName);
+        static string Shorten(string name)
+        {
+            if (name == null || name.Length <= 64) return name;
+            uint hash = 2166136261;
+            foreach (char ch in name) hash = (hash ^ ch) * 16777619;
+            return name.Substring(0, 55) + "_" + hash.ToString("x8");
+        }
         protected override string GetSqlCreateColumnTypeForBoolean(DBTable table, DBColumn column) => "bit";
-        protected override string GetSqlCreateColumnTypeForString(DBTable table, DBColumn column) => column.Size > 0 && column.Size <= 255 ? "varchar(" + column.Size + ")" : "longtext";
+        /// <summary>A sized string is a varchar of its size (up to the 16383 characters a utf8mb4 varchar holds), as the program's column checks expect.</summary>
+        protected override string GetSqlCreateColumnTypeForString(DBTable table, DBColumn column) => column.Size > 0 && column.Size <= 16383 ? "varchar(" + column.Size + ")" : "longtext";
         protected override string GetSqlCreateColumnTypeForDecimal(DBTable table, DBColumn column) => "decimal(28,8)";
         protected override string GetSqlCreateColumnTypeForDateTime(DBTable table, DBColumn column) => "datetime";
         protected override string GetSqlCreateColumnTypeForByteArray(DBTable table, DBColumn column) => "longblob";
@@ -747,7 +758,7 @@ namespace DevExpress.Xpo.DB
                 using (var cmd = p.CreateCommand())
                 {
                     cmd.CommandText = "select column_name from information_schema.columns where table_schema = " + schemaExpr + " and lower(table_name) = lower(@t)";
-                    var par = cmd.CreateParameter(); par.ParameterName = "@t"; par.Value = name; cmd.Parameters.Add(par);
+                    var par = cmd.CreateParameter(); par.ParameterName = "@t"; par.Value = p.ComposeSafeTableName(name); cmd.Parameters.Add(par);
                     using (var r = cmd.ExecuteReader()) while (r.Read()) t.Columns.Add(new DBColumn(Convert.ToString(r.GetValue(0)), false, null, 0, DBColumnType.Unknown));
                 }
                 if (t.Columns.Count > 0) res.Add(t);
