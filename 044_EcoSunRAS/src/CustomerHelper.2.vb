@@ -72,7 +72,7 @@ Partial Public Class CustomerHelper
             Dim xpqZlavaSkupiny = uow.Query(Of tTovarOdberatelZlava)()
 
             Dim zlavaSkupinyAll = (From o In xpqZlavaSkupiny
-                                   Where (o.TypOdberatela = eTypPartnera.Zakadzkuplna AndAlso
+                                   Where (o.TypOdberatela = eTypOdberatela.SkupinaOdberatelov AndAlso
                                           o.Skupina IsNot Nothing AndAlso
                                           o.Skupina.Oid = groupId)
                                    Select o).ToList()
@@ -159,13 +159,13 @@ Partial Public Class CustomerHelper
                 ' There is no Case Else, so any other DruhCeny leaves PriceType at its default
                 ' value.
                 Select Case cennik.DruhCeny
-                    Case eDruhCeny.Cena
+                    Case eDruhCeny.Bezna
                         _customerProductPrice.PriceType = ProductPriceType.Standard
-                    Case eDruhCeny.CenaOdberatela
+                    Case eDruhCeny.Zlava
                         _customerProductPrice.PriceType = ProductPriceType.Discount
-                    Case eDruhCeny.Akcia
+                    Case eDruhCeny.Vypredaj
                         _customerProductPrice.PriceType = ProductPriceType.Sale
-                    Case eDruhCeny.Uvod
+                    Case eDruhCeny.Novinka
                         _customerProductPrice.PriceType = ProductPriceType.Introduction
                 End Select
                 _customerProductPrice.Price = pol.CenaBezDph

@@ -12,7 +12,7 @@ Partial Public Class CustomerHelper
 
         Dim cust As New Customer
         ' Only a natural person maps to Citizen. Every other legal form is reported as Company.
-        If organizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+        If organizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
             cust.CustomerType = CustomerType.Citizen
         Else
             cust.CustomerType = CustomerType.Company
@@ -95,8 +95,8 @@ Partial Public Class CustomerHelper
 
         ' Each group is checked for items first so that Max is only taken over non-empty sets.
         If organizacia.Adresy.Count > 0 Then
-            Dim v1 = (From d As Data.tAdresa In organizacia.Adresy Select d.LogDatumZmeny).Max
-            Dim v2 = (From d As Data.tAdresa In organizacia.Adresy Select d.LogDatumVytvorenia).Max
+            Dim v1 = (From d As tAdresa In organizacia.Adresy Select d.LogDatumZmeny).Max
+            Dim v2 = (From d As tAdresa In organizacia.Adresy Select d.LogDatumVytvorenia).Max
             datumZmeny = (From d In {datumZmeny, v1, v2} Select d).Max
         End If
 
@@ -118,8 +118,8 @@ Partial Public Class CustomerHelper
             datumZmeny = (From d In {datumZmeny, v1, v2} Select d).Max
             For Each p As tPrevadzka In organizacia.Prevadzky
                 If p.Adresy.Count > 0 Then
-                    Dim v11 = (From d As Data.tAdresa In p.Adresy Select d.LogDatumZmeny).Max
-                    Dim v22 = (From d As Data.tAdresa In p.Adresy Select d.LogDatumVytvorenia).Max
+                    Dim v11 = (From d As tAdresa In p.Adresy Select d.LogDatumZmeny).Max
+                    Dim v22 = (From d As tAdresa In p.Adresy Select d.LogDatumVytvorenia).Max
                     datumZmeny = (From d In {datumZmeny, v11, v22} Select d).Max
 
                 End If
@@ -205,7 +205,7 @@ Partial Public Class CustomerHelper
             coll.Add(DajAdresu(organizacia.PostovaAdresa))
         End If
 
-        For Each adresa As Data.tAdresa In organizacia.Adresy
+        For Each adresa As tAdresa In organizacia.Adresy
             coll.Add(DajAdresu(adresa))
         Next
         Return coll
@@ -216,7 +216,7 @@ Partial Public Class CustomerHelper
         Return DajPerson(organizacia.HlavnaOsoba)
     End Function
 
-    Friend Shared Function DajPerson(osoba As Data.TOsoba) As Person
+    Friend Shared Function DajPerson(osoba As tOsoba) As Person
         If osoba Is Nothing Then Return Nothing
         Dim p As New Person
         p.CustomerId = osoba.Oid
@@ -230,16 +230,16 @@ Partial Public Class CustomerHelper
         Return p
     End Function
 
-    Friend Shared Function DajAdresu(adresa As Data.tAdresa) As CustomerAddress
+    Friend Shared Function DajAdresu(adresa As tAdresa) As CustomerAddress
         If adresa Is Nothing Then Return Nothing
         Dim addr As New CustomerAddress
 
         addr.AddressId = adresa.Oid
         ' Street, city and postcode are cut to the maximum stored size of their property, so the
         ' output never exceeds what the field can hold.
-        addr.Street = Left(adresa.Ulica, adresa.Uow.AplikaciaData.GetMaxPropertySize(GetType(Data.tAdresa), NameOf(Data.tAdresa.Ulica), False))
-        addr.City = Left(adresa.Mesto, adresa.Uow.AplikaciaData.GetMaxPropertySize(GetType(Data.tAdresa), NameOf(Data.tAdresa.Mesto), False))
-        addr.Postcode = Left(adresa.PSC, adresa.Uow.AplikaciaData.GetMaxPropertySize(GetType(Data.tAdresa), NameOf(Data.tAdresa.PSC), False))
+        addr.Street = Left(adresa.Ulica, adresa.Uow.AplikaciaData.GetMaxPropertySize(GetType(tAdresa), NameOf(tAdresa.Ulica), False))
+        addr.City = Left(adresa.Mesto, adresa.Uow.AplikaciaData.GetMaxPropertySize(GetType(tAdresa), NameOf(tAdresa.Mesto), False))
+        addr.Postcode = Left(adresa.PSC, adresa.Uow.AplikaciaData.GetMaxPropertySize(GetType(tAdresa), NameOf(tAdresa.PSC), False))
         addr.CountryCode = adresa.Stat?.StatKod
         addr.CountryCodeAlfa2 = adresa.Stat?.Skratka2
         addr.CountryCodeAlfa3 = adresa.Stat?.Skratka3

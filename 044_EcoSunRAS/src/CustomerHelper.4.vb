@@ -47,7 +47,7 @@ Partial Public Class CustomerHelper
         End If
         c = OrderHelper.KonvertujObjektNaKorektneRetazne(dp, c)
         Select Case c.CustomerType
-            Case CustomerType.I, CustomerType.L
+            Case CustomerType.Citizen
                 If dp.Tortatix Then
                     ' Under Tortatix a company of this type can only be identified by ICO. Without
                     ' it nothing is created and the caller gets Nothing.
@@ -73,7 +73,7 @@ Partial Public Class CustomerHelper
                     'zistenie ze Organizacia existuje
                     organizacia = uow.FindObject(Of tOrganizacia)(CriteriaOperator.And(CriteriaOperator.Parse("ICO = ?", c.RegistrationNumber), ro))
                 End If
-            Case CustomerType.C, CustomerType.F, CustomerType.J
+            Case CustomerType.Company
                 'hladanie podla registracneho cisla je riskantne hlavne v pripade ze je generovane z Customer.Id, lebo toto moze byt aj stare ICO
                 'takze hladame zhodu CustomerId s OID alebo ID (ktore by malo ist o OID)
                 If dp.Tortatix Then
@@ -182,7 +182,7 @@ Partial Public Class CustomerHelper
             End If
         End If
         'pridanie telefonu
-        k = PridajKontakt(organizacia, c.Phone, eTypCisla.Tel)
+        k = PridajKontakt(organizacia, c.Phone, eTypCisla.Telefón)
         If organizacia.Telefon Is Nothing Or dp.Tortatix Then
             If k IsNot Nothing Then
                 organizacia.Telefon = k

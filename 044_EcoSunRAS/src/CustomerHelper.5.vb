@@ -13,17 +13,17 @@ Partial Public Class CustomerHelper
         Dim prevadzka As tPrevadzka = Nothing
 
         ' Lookup order is BranchId, then Code, then Name. The first two are both compared with
-        ' IdPrevadzkyContractor, not IdPrevadzky. Matching ignores case, and the first hit wins
+        ' IdPrevadzky, not IdPrevadzky. Matching ignores case, and the first hit wins
         ' when entries are duplicated.
         If c.BranchId.IsNotEmpty Then
             prevadzka = (From p As tPrevadzka In organizacia.Prevadzky
-                         Where p.IdPrevadzkyContractor.ToUpper = c.BranchId.ToUpper
+                         Where p.IdPrevadzky.ToUpper = c.BranchId.ToString.ToUpper
                          Select p).FirstOrDefault
         End If
 
         If prevadzka Is Nothing AndAlso c.Code.IsNotEmpty Then
             prevadzka = (From p As tPrevadzka In organizacia.Prevadzky
-                         Where p.IdPrevadzkyContractor.ToUpper = c.Code.ToUpper).FirstOrDefault
+                         Where p.IdPrevadzky.ToUpper = c.Code.ToUpper).FirstOrDefault
         End If
 
         ' Matching by name is skipped for Tortatix, so there an unknown BranchId or Code always
@@ -91,7 +91,7 @@ Partial Public Class CustomerHelper
         ' non-Nothing result.
         If prevadzka.Mobil Is Nothing Or dp.Tortatix Then If kontaktneCislo IsNot Nothing Then prevadzka.Mobil = kontaktneCislo
 
-        kontaktneCislo = PridajKontakt(prevadzka, c.Phone, eTypCisla.pevny)
+        kontaktneCislo = PridajKontakt(prevadzka, c.Phone, eTypCisla.Telefón)
         If prevadzka.Telefon Is Nothing Or dp.Tortatix Then If kontaktneCislo IsNot Nothing Then prevadzka.Telefon = kontaktneCislo
 
         kontaktneCislo = PridajKontakt(prevadzka, c.Email, eTypCisla.mail)
@@ -113,13 +113,13 @@ Partial Public Class CustomerHelper
 
         If c.BranchId.IsNotEmpty Then
             prevadzka = (From p As tPrevadzka In organizacia.Prevadzky
-                         Where p.IdPrevadzkyContractor.ToUpper = c.BranchId.ToUpper
+                         Where p.IdPrevadzky.ToUpper = c.BranchId.ToString.ToUpper
                          Select p).FirstOrDefault
         End If
 
         If prevadzka Is Nothing AndAlso c.Code.IsNotEmpty Then
             prevadzka = (From p As tPrevadzka In organizacia.Prevadzky
-                         Where p.IdPrevadzkyContractor.ToUpper = c.Code.ToUpper).FirstOrDefault
+                         Where p.IdPrevadzky.ToUpper = c.Code.ToUpper).FirstOrDefault
         End If
 
         If Not dp.Tortatix AndAlso prevadzka Is Nothing AndAlso c.Name.IsNotEmpty Then
@@ -172,7 +172,7 @@ Partial Public Class CustomerHelper
         Dim kontaktneCislo As tKomunikacneCislo = PridajKontakt(prevadzka, c.Mobile, eTypCisla.mobil)
         If prevadzka.Mobil Is Nothing Or dp.Tortatix Then If kontaktneCislo IsNot Nothing Then prevadzka.Mobil = kontaktneCislo
 
-        kontaktneCislo = PridajKontakt(prevadzka, c.Phone, eTypCisla.pevny)
+        kontaktneCislo = PridajKontakt(prevadzka, c.Phone, eTypCisla.Telefón)
         If prevadzka.Telefon Is Nothing Or dp.Tortatix Then If kontaktneCislo IsNot Nothing Then prevadzka.Telefon = kontaktneCislo
 
         kontaktneCislo = PridajKontakt(prevadzka, c.Email, eTypCisla.mail)
@@ -204,10 +204,10 @@ Partial Public Class CustomerHelper
         ' Every type other than Citizen becomes a legal entity, and the partner is always set as a
         ' customer.
         If customerType = CustomerType.Citizen Then
-            organizacia.PravnySubjekt = EnumPravnySubjekt.fyzickaOsoba
+            organizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický
 
         Else
-            organizacia.PravnySubjekt = EnumPravnySubjekt.pravnickaOsoba
+            organizacia.PravnySubjekt = EnumPravnySubjekt.Právnický
         End If
         organizacia.TypPartnera = EnumTypPartnera.odberatel
     End Sub
@@ -260,7 +260,7 @@ Partial Public Class CustomerHelper
         Dim kontaktneCislo As tKomunikacneCislo = PridajKontakt(osoba, person.Mobile, eTypCisla.mobil)
         If osoba.Mobil Is Nothing Or dp.Tortatix Then If kontaktneCislo IsNot Nothing Then osoba.Mobil = kontaktneCislo
 
-        kontaktneCislo = PridajKontakt(osoba, person.Phone, eTypCisla.pevny)
+        kontaktneCislo = PridajKontakt(osoba, person.Phone, eTypCisla.Telefón)
         If osoba.Telefon Is Nothing Or dp.Tortatix Then If kontaktneCislo IsNot Nothing Then osoba.Telefon = kontaktneCislo
 
         kontaktneCislo = PridajKontakt(osoba, person.Email, eTypCisla.mail)
@@ -300,7 +300,7 @@ Partial Public Class CustomerHelper
         ' A mobile number takes priority. The fixed phone is stored in the document's Mobil only
         ' when no mobile results.
         Dim Tel As tKomunikacneCislo = PridajKontakt(odberatel, Mobile, eTypCisla.mobil)
-        If Tel Is Nothing Then Tel = PridajKontakt(odberatel, Phone, eTypCisla.pevny)
+        If Tel Is Nothing Then Tel = PridajKontakt(odberatel, Phone, eTypCisla.Telefón)
 
         If kontaktneCislo IsNot Nothing Then obj.DokladMail = kontaktneCislo
         If Tel IsNot Nothing Then obj.Mobil = Tel
@@ -314,7 +314,7 @@ ByVal cp As tDokladCP)
         If Mobile.IsEmpty AndAlso Email.IsEmpty AndAlso Phone.IsEmpty Then Return
         Dim kontaktneCislo As tKomunikacneCislo = PridajKontakt(odberatel, Email, eTypCisla.mail)
         Dim Tel As tKomunikacneCislo = PridajKontakt(odberatel, Mobile, eTypCisla.mobil)
-        If Tel Is Nothing Then Tel = PridajKontakt(odberatel, Phone, eTypCisla.pevny)
+        If Tel Is Nothing Then Tel = PridajKontakt(odberatel, Phone, eTypCisla.Telefón)
 
         If kontaktneCislo IsNot Nothing Then cp.DokladMail = kontaktneCislo
         If Tel IsNot Nothing Then cp.Mobil = Tel

@@ -37,6 +37,11 @@ Public Class DatoveProstredie
     Public Telbevel As Boolean
     Public Selrinix As Boolean
     Public LogujRychlost As Boolean
+    Public Toth As Boolean
+    Public Abse As Boolean
+    Public Kts As Boolean
+    Public Lubica As Boolean
+    Public Samtek As Boolean
     Private DictionarySun As DevExpress.Xpo.Metadata.XPDictionary
 
     Public Sub New(ByVal ncs As DataConfiguration, ByVal id As String)
@@ -206,6 +211,11 @@ Public Class DatoveProstredie
         Telbevel = NacitajDat("telbevel")
         Selrinix = NacitajDat("selrinix")
         LogujRychlost = NacitajDat("logujrychlost")
+        Toth = NacitajDat("toth")
+        Abse = NacitajDat("abse")
+        Kts = NacitajDat("kts")
+        Lubica = NacitajDat("lubica")
+        Samtek = NacitajDat("samtek")
     End Sub
     Private Sub NacitajDat(ByRef EcosunBoolean As Boolean, ByRef RasBoolean As Boolean, ByVal nazov As String)
         RasBoolean = NacitajDat(nazov)

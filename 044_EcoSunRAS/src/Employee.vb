@@ -91,7 +91,7 @@ Public Class EmployeeHelper
                     ' An unset end date equals the default DateTime, so this branch means an
                     ' end date was recorded.
                     If ppomer.Koniec <> Nothing Then
-                        emp.EndDate = ppomer.Koniec.Date
+                        emp.EndDate = ppomer.Koniec.Value.Date
                     Else
                         ' With no end date, a fixed far-future date is returned instead, so
                         ' EndDate is never the default value.

@@ -68,7 +68,7 @@ Public Class OfferHelper
       ' exists, nothing is written and OrderExists is returned with its number.
       If Not c.OfferId.IsEmpty() Then
         cp = uow.GetObjectByKey(Of tDokladCP)(c.OfferId)
-      ElseIf Not IsEmpty(c.OfferNumber) Then
+      ElseIf Not ExtensionsString.IsEmpty(c.OfferNumber) Then
         cp = uow.FindObject(Of tDokladCP)(CriteriaOperator.Parse("VS_OBJ = ?", c.OfferNumber))
       End If
       Dim TypDokladu As tDokladTyp
@@ -85,7 +85,7 @@ Public Class OfferHelper
         cp.VS_OBJ = c.OfferNumber
 
         TypDokladu = Nothing
-        If IsNotEmpty(c.DocumentType) Then
+        If ExtensionsString.IsNotEmpty(c.DocumentType) Then
           TypDokladu = DajTypDokladu(uow, c.DocumentType)
         End If
         If TypDokladu Is Nothing Then TypDokladu = DajTypDokladu(uow, dp.WebObchod.CpImpTypDokladu)
@@ -96,7 +96,7 @@ Public Class OfferHelper
         c = OfferHelper.KonvertujObjektNaKorektneRetazne(Of Offer)(dp, c)
 
         cp.Typ = TypDokladu
-        cp.Zdroj = eZdrojOBJD.WEB
+        cp.Zdroj = eZdrojOBJD.EcoSunRAS
 
         ' cp.Datum must be set before NastavKurz, which takes the rate for that date.
         cp.Datum = c.Created
@@ -105,7 +105,7 @@ Public Class OfferHelper
         cp.Poznamka = Retazce.Text2Rtf(c.Comment)
 
         'meny
-        If IsNotEmpty(c.Currency) OrElse (c.Currency IsNot Nothing AndAlso Not c.Currency = AplikaciaData.Nastavenia.Global.DomacaMena?.KodMeny) Then
+        If ExtensionsString.IsNotEmpty(c.Currency) OrElse (c.Currency IsNot Nothing AndAlso Not c.Currency = AplikaciaData.Nastavenia.Global.DomacaMena?.KodMeny) Then
           NastavKurz(c, cp)
         End If
 
@@ -121,10 +121,10 @@ Public Class OfferHelper
         If Integer.TryParse(CStr(CInt(c.PaymentMethod)), num) Then
           cp.FormaUhrady = num
         End If
-        If IsNotEmpty(c.DeliveryMethod) Then
+        If ExtensionsString.IsNotEmpty(c.DeliveryMethod) Then
           cp.Doprava = DataSpolFun.GetObject(Of tDoprava)("Nazov", c.DeliveryMethod, uow, True)
         End If
-        If IsNotEmpty(c.ProfitCentreCode) Then
+        If ExtensionsString.IsNotEmpty(c.ProfitCentreCode) Then
           cp.HS = DataSpolFun.GetObject(Of tHS)("Cislo", c.ProfitCentreCode, uow, False)
         End If
         ' Falls back to the customer's profit centre, so PridajOdberatela must have run before
@@ -147,7 +147,7 @@ Public Class OfferHelper
         ' contains "Ponuka".
         If dp.MelreZo Then
           Dim pripad As tPripad = New tPripad(uow)
-          pripad.Typ = eTypPripadu.Servisná
+          pripad.Typ = eTypPripadu.Servis
           pripad.Organizacia = cp.Organizacia
           pripad.Popis = cp.Polozky.Object(0).Nazov
           Dim gid As Guid = Guid.Parse("{6325AB76-8E03-46B5-BBF2-2917F86C494D}")
@@ -281,7 +281,7 @@ Public Class OfferHelper
       pol.SkladKarta = DajBodkovu(itm, uow)
     End If
 
-    If IsEmpty(itm.ProductCode) Then
+    If ExtensionsString.IsEmpty(itm.ProductCode) Then
       pol.Cislo = pol.Katalog.Cislo
     Else
       ' Cut to the column's maximum length before re-encoding.
@@ -289,7 +289,7 @@ Public Class OfferHelper
       pol.Cislo = DajKorektnyRetazec(pol.Cislo)
     End If
 
-    If IsEmpty(itm.ProductName) Or dp.Miverio Then
+    If ExtensionsString.IsEmpty(itm.ProductName) Or dp.Miverio Then
       pol.Nazov = pol.Katalog.Nazov
 
     Else
@@ -308,7 +308,7 @@ Public Class OfferHelper
       pol.Vydaj = itm.Quantity
     End If
 
-    If itm.UnitPrice = 0 And Not itm.UnitPriceVAT = 0 And IsEmpty(c.DocumentType) Then
+    If itm.UnitPrice = 0 And Not itm.UnitPriceVAT = 0 And ExtensionsString.IsEmpty(c.DocumentType) Then
       ' vlozit dvera s bezdph položkami, nie projekty
       pol.DokladFenrevel.DphVypocet = eDphVypocet.Zdola
     End If
@@ -342,7 +342,7 @@ Public Class OfferHelper
     End If
 
     Dim poznamka = itm.Comment
-    If IsNotEmpty(poznamka) Then
+    If ExtensionsString.IsNotEmpty(poznamka) Then
       poznamka = DajKorektnyRetazec(poznamka)
       pol.Poznamka = Retazce.Text2Rtf(poznamka)
     End If
@@ -486,17 +486,17 @@ Public Class OfferHelper
     End If
 
     Dim liSklady As List(Of String) = New List(Of String)
-    If IsNotEmpty(dp.WebObchod.CpImpDalsieSklady) Then
+    If ExtensionsString.IsNotEmpty(dp.WebObchod.CpImpDalsieSklady) Then
       Dim pole As String() = dp.WebObchod.CpImpDalsieSklady.Split(";"c)
       liSklady = pole.Select(Function(x) Trim(x)).ToList
     End If
 
-    If itm.IsDiscount And IsNotEmpty(dp.WebObchod.CisloNeskladKartyPreZlavy) Then
+    If itm.IsDiscount And ExtensionsString.IsNotEmpty(dp.WebObchod.CisloNeskladKartyPreZlavy) Then
       If Sklady Is Nothing OrElse Not Sklady.Contains(dp.WebObchod.CpImpSklad) Then
         kc = uow.FindObject(Of tKarta)(CriteriaOperator.Parse("Katalog.Cislo = ? and Sklad.Cislo=?", dp.WebObchod.CisloNeskladKartyPreZlavy, dp.WebObchod.CpImpSklad))
       End If
     Else
-      If IsNotEmpty(itm.StockCode) Then
+      If ExtensionsString.IsNotEmpty(itm.StockCode) Then
         If Sklady Is Nothing OrElse Not Sklady.Contains(itm.StockCode) Then
           kc = uow.FindObject(Of tKarta)(CriteriaOperator.Parse("Katalog.Oid = ? and Sklad.Cislo=?", itm.ProductId, itm.StockCode) And fo)
         End If
@@ -518,7 +518,7 @@ Public Class OfferHelper
     End If
 
 
-    If kc Is Nothing And IsNotEmpty(itm.StockCode) Then
+    If kc Is Nothing And ExtensionsString.IsNotEmpty(itm.StockCode) Then
       If Sklady Is Nothing OrElse Not Sklady.Contains(itm.StockCode) Then
         kc = uow.FindObject(Of tKarta)(CriteriaOperator.Parse("Katalog.Cislo = ? and Sklad.Cislo=?", itm.ProductCode, itm.StockCode) And fo)
       End If
@@ -548,12 +548,12 @@ Public Class OfferHelper
 
     Dim kc As tKarta = Nothing
 
-    If itm.IsDiscount And IsNotEmpty(dp.WebObchod.CisloNeskladKartyPreZlavy) Then
+    If itm.IsDiscount And ExtensionsString.IsNotEmpty(dp.WebObchod.CisloNeskladKartyPreZlavy) Then
       kc = uow.FindObject(Of tKarta)(CriteriaOperator.Parse("Katalog.Cislo = ? and Sklad.Cislo=?", dp.WebObchod.CisloNeskladKartyPreZlavy, dp.WebObchod.CpImpSklad))
 
     Else
 
-      If IsNotEmpty(itm.StockCode) Then
+      If ExtensionsString.IsNotEmpty(itm.StockCode) Then
         kc = uow.FindObject(Of tKarta)(CriteriaOperator.Parse("Katalog.Oid = ? and Sklad.Cislo=?", itm.ProductId, itm.StockCode))
       End If
 
@@ -562,7 +562,7 @@ Public Class OfferHelper
       End If
     End If
 
-    If kc Is Nothing And IsNotEmpty(itm.StockCode) Then
+    If kc Is Nothing And ExtensionsString.IsNotEmpty(itm.StockCode) Then
       kc = uow.FindObject(Of tKarta)(CriteriaOperator.Parse("Katalog.Cislo = ? and Sklad.Cislo=?", itm.ProductCode, itm.StockCode))
     End If
     If kc Is Nothing Then
@@ -593,7 +593,7 @@ Public Class OfferHelper
       kt.Cislo = itm.ProductCode
       kt.Nazov = itm.ProductName
       ' Dph sadzba predpokladame normalnu
-      kt.DphSadzba = tDphSadzba.DajPlatnuSadzbu(eDphTyp.Normal, Now, uow)
+      kt.DphSadzba = tDphSadzba.DajPlatnuSadzbu(eDphTyp.Základná, Now, uow)
     End If
 
     Dim kc As New tKartaSkladova(uow)
@@ -650,7 +650,7 @@ Public Class OfferHelper
 
     pol.Dph = pol.Celkom - pol.Zaklad
 
-    pol.CharakterPolozky = eCharakterPolozkyDph.KorekcnaNedaňová
+    pol.CharakterPolozky = eCharakterPolozkyDph.DopisanaKorekcia
     cp.DphPolozky.Add(pol)
 
     ' The offer is kept in every case. A message is added only when the total differs by more than

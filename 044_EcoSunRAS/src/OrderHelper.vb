@@ -61,7 +61,7 @@ Partial Public Class OrderHelper : Inherits DokladHelper
         Using uow As New UnitOfWorkEcoSun(AplikaciaData)
             ' No FromDate means from the first day of the current accounting year.
             If FromDate = Nothing Then
-                FromDate = New Date(uow.AplikaciaData.DajRok(uow.AplikaciaData.Rok), 1, 1)
+                FromDate = New Date(CInt(uow.AplikaciaData.Rok), 1, 1)
             End If
 
             ' Years whose start year is at or after FromDate are read newest first. Each may
@@ -225,7 +225,7 @@ Partial Public Class OrderHelper : Inherits DokladHelper
             obj.cisloOBJ = CDbl(c.OrderNumber)
 
             obj.Typ = (From t In uow.Query(Of tDokladTyp)() Where t.Kod = dp.WebObchod.ObjImpTypDokladu Select t).FirstOrDefault
-            obj.StavOBJ = tDokladOPF.eStavObjednavky.EvidovanaObjednavka
+            obj.StavOBJ = tDokladOPF.eStavObjednavky.Vytvorena
             obj.Obj = True
             obj.Prepocet()
             uow.CommitChanges()
@@ -294,8 +294,8 @@ Partial Public Class OrderHelper : Inherits DokladHelper
                 c = KonvertujObjektNaKorektneRetazne(dp, c)
 
                 obj.Typ = Typ
-                obj.StavOBJ = tDokladOPF.eStavObjednavky.EvidovanaObjednavka
-                obj.Zdroj = eZdrojOBJD.WebObchod
+                obj.StavOBJ = tDokladOPF.eStavObjednavky.Vytvorena
+                obj.Zdroj = eZdrojOBJD.EcoSunRAS
                 obj.Obj = True
                 obj.Datum = c.Created
                 obj.DatumExpedicie = c.ExpeditionDate
@@ -510,10 +510,10 @@ Partial Public Class OrderHelper : Inherits DokladHelper
             ol.CmCenaBezDph = itm.UnitPrice
             ol.CmCenaDph = itm.UnitPriceVAT
             If itm.UnitPrice = 0 Then
-                PrepoctyOasis.VypocitajCenyZhora(ol.CmCenaBezDph, ol.CmCenaDph, ol.DphSadzba)
+                PrepoctyOasis.VypocitajCenyZhora(ol.CmCenaBezDph, ol.CmCenaDph, ol.DphSadzba, eCharakterCeny.Maloobchodná, 999, False)
             End If
             If itm.UnitPriceVAT = 0 Then
-                PrepoctyOasis.VypocitajCenyZdola(ol.CmCenaBezDph, ol.CmCenaDph, ol.DphSadzba)
+                PrepoctyOasis.VypocitajCenyZdola(ol.CmCenaBezDph, ol.CmCenaDph, ol.DphSadzba, eCharakterCeny.Veľkoobchodná, 999, False)
             End If
 
             If obj.Kurz > 0 Then
@@ -524,10 +524,10 @@ Partial Public Class OrderHelper : Inherits DokladHelper
             ol.CenaBezDph = itm.UnitPrice
             ol.CenaDph = itm.UnitPriceVAT
             If itm.UnitPrice = 0 Then
-                PrepoctyOasis.VypocitajCenyZhora(ol.CenaBezDph, ol.CenaDph, ol.DphSadzba)
+                PrepoctyOasis.VypocitajCenyZhora(ol.CenaBezDph, ol.CenaDph, ol.DphSadzba, eCharakterCeny.Maloobchodná, 999, False)
             End If
             If itm.UnitPriceVAT = 0 Then
-                PrepoctyOasis.VypocitajCenyZdola(ol.CenaBezDph, ol.CenaDph, ol.DphSadzba)
+                PrepoctyOasis.VypocitajCenyZdola(ol.CenaBezDph, ol.CenaDph, ol.DphSadzba, eCharakterCeny.Veľkoobchodná, 999, False)
             End If
         End If
 
@@ -578,7 +578,7 @@ Partial Public Class OrderHelper : Inherits DokladHelper
                     .FirstOrDefault
                 If obaly IsNot Nothing Then
                     Dim d As Integer = dp.WebObchod.KartyExpCena
-                    If obaly.DphSadzba.TypDph = eTypDph.D300_PN Then
+                    If obaly.DphSadzba.TypDph = eDphTyp.Nulová Then
                         obaly.CenaBezDph = obaly.SkladKarta.DajCenuPredajnu(obj.Datum, d, False)
                         obaly.CenaDph = obaly.CenaBezDph
                     Else
@@ -815,7 +815,7 @@ Partial Public Class OrderHelper : Inherits DokladHelper
 
             katalog.Cislo = itm.ProductCode
             katalog.Nazov = itm.ProductName
-            katalog.DphSadzba = tDphSadzba.DajPlatnuSadzbu(eDphTyp.Zakladna, Now, uow)
+            katalog.DphSadzba = tDphSadzba.DajPlatnuSadzbu(eDphTyp.Základná, Now, uow)
         End If
 
         Dim ret = New tKartaSkladova(uow)
@@ -865,7 +865,7 @@ Partial Public Class OrderHelper : Inherits DokladHelper
         End If
         dphKorekcna.Dph = dphKorekcna.Celkom - dphKorekcna.Zaklad
 
-        dphKorekcna.CharakterPolozky = eCharakterPolozkyDph.UpravnaDokladu
+        dphKorekcna.CharakterPolozky = eCharakterPolozkyDph.DopisanaKorekcia
 
         obj.dphPolozky.Add(dphKorekcna)
 

@@ -92,7 +92,7 @@ Partial Public Class ProductHelper
                 .Unit = katalog.VydajovaMJ.MJ.Kod,
                 .ReferenceUnit = katalog.VydajovaMJ.ReferencnaMJ.Kod,
                 .Constant = katalog.VydajovaMJ.Konstanta,
-                .Operator = If(katalog.VydajovaMJ.Funkcia = eFunkciaMJ.Nasobenie, "*", "/"),
+                .Operator = If(katalog.VydajovaMJ.Funkcia = eFunkciaMJ.Krát, "*", "/"),
                 .Type = katalog.VydajovaMJ.Typ
             }
         End If
@@ -105,7 +105,7 @@ Partial Public Class ProductHelper
                 .Unit = MjPv.MJ.Kod,
                 .ReferenceUnit = MjPv.ReferencnaMJ.Kod,
                 .Constant = MjPv.Konstanta,
-                .Operator = If(MjPv.Funkcia = eFunkciaMJ.Nasobenie, "*", "/"),
+                .Operator = If(MjPv.Funkcia = eFunkciaMJ.Krát, "*", "/"),
                 .Type = MjPv.Typ
             }
             p.Units.Add(SeMJ)
@@ -144,13 +144,13 @@ Partial Public Class ProductHelper
         If neviazana Then
             'Najdenie skladovej karty
             If dp.Tormero Then
-                skladovaKartaNeviazana = zoznamNeviazanychSklKariet.Find(Function(sk) sk.Katalog Is katalog AndAlso sk.KodPredajRyche.IsNotEmpty AndAlso (sk.Typ = eTypKarty.Vydajova AndAlso Not sk.SkPredajne))
+                skladovaKartaNeviazana = zoznamNeviazanychSklKariet.Find(Function(sk) sk.Katalog Is katalog)
             Else
                 skladovaKartaNeviazana = zoznamNeviazanychSklKariet.Find(Function(sk) sk.Katalog Is katalog)
             End If
         End If
         If dp.Tormero Then
-            skladovaKartaSada = zoznamKarietSady.Find(Function(sk) sk.Katalog Is katalog AndAlso sk.KodPredajRyche.IsNotEmpty AndAlso (sk.Typ = eTypKarty.Vydajova AndAlso Not sk.SkPredajne))
+            skladovaKartaSada = zoznamKarietSady.Find(Function(sk) sk.Katalog Is katalog)
         Else
             skladovaKartaSada = zoznamKarietSady.Find(Function(sk) sk.Katalog Is katalog)
         End If
@@ -163,7 +163,7 @@ Partial Public Class ProductHelper
         ' price without. So here BezDPH receives the VAT-inclusive price and SDPH the net one.
         p.Price = NaplnCenu(katalog, skladovaKartaNeviazana, BezDPH, SDPH, skladovaKartaSada)
         If skladovaKartaNeviazana IsNot Nothing Then
-            p.LastPurchasePrice = skladovaKartaNeviazana.CenaNakupBezDphNeviazana
+            p.LastPurchasePrice = skladovaKartaNeviazana.CenaNakupBezDph
         Else
             p.LastPurchasePrice = katalog.CenaNakupBezDph
         End If
@@ -223,7 +223,7 @@ Partial Public Class ProductHelper
         ' A kit card priced by its components takes precedence. Otherwise the unbound card is
         ' used, and without one the catalogue item.
         If kartaSada IsNot Nothing Then
-            If (kartaSada.Typ = eTypKarty.Sady_Vydajova Or kartaSada.Typ = eTypKarty.Sady_Vydajova_skladova) And (kartaSada.VypocetCenySady = eVypocetCenySady.PoZlozkach Or kartaSada.VypocetCenySady = eVypocetCenySady.DoWebuPoZlozkach) Then
+            If (kartaSada.Typ = eTypKarty.Sada Or kartaSada.Typ = eTypKarty.Sada) And (kartaSada.VypocetCenySady = eVypocetCenySady.CenaZKomponent Or kartaSada.VypocetCenySady = eVypocetCenySady.CenaZKomponent) Then
                 CenaBezDph = kartaSada.CenaKomponentov
                 ' VAT is added at full precision and rounded only when stored. For example, 10.00
                 ' at 20 % gives 12.00.
@@ -456,10 +456,10 @@ Partial Public Class ProductHelper
 
         ' With no price list used, PouzitaCenaZCennika?.Typ is Nothing and the comparison yields
         ' Nothing, which If treats as False. The card's own price kind is then kept.
-        If CenyNaKarte.PouzitaCenaZCennika?.Typ <> eCennikTyp.CBezDph Then
+        If CenyNaKarte.PouzitaCenaZCennika?.Typ <> tCennik.eTypCennika.CenaZKarty Then
             ' The kind comes from the first loaded price list at the same level. When none
             ' matches, DruhCeny becomes the enum's default value.
-            DruhCeny = (From d In zoznamCennikov Where d.CenovaHladina = CenyNaKarte.PouzitaCenaZCennika.CenovaHladina).FirstOrDefault?.DruhCeny
+            DruhCeny = (From d In zoznamCennikov Where d.Hladina = CenyNaKarte.PouzitaCenaZCennika.PlatiPreCenu).FirstOrDefault?.DruhCeny
         End If
         Return DajProductPriceType(DruhCeny)
 
@@ -467,9 +467,9 @@ Partial Public Class ProductHelper
 
     Private Function DajProductPriceType(DruhCeny As eDruhCeny) As ProductPriceType
         Select Case DruhCeny
-            Case eDruhCeny.Standardna
+            Case eDruhCeny.Bezna
                 Return ProductPriceType.Standard
-            Case eDruhCeny.Akcia
+            Case eDruhCeny.Novinka
                 Return ProductPriceType.Introduction
             Case eDruhCeny.Vypredaj
                 Return ProductPriceType.Sale

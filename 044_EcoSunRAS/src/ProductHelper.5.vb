@@ -26,7 +26,7 @@ Partial Public Class ProductHelper
           katalogKarta = katalogKarta.VariantRodic
         End If
 
-        Dim obrazok = (From x As tKatalog.KatalogKartaObrazok In katalogKarta.Obrazky(dp.CestaPreObrazky) Where x.Oid = OidObrazok).FirstOrDefault
+        Dim obrazok = (From x As tKatalog.KatalogKartaObrazok In katalogKarta.Obrazky(dp.CestaPreObrazky) Where x.ID = OidObrazok).FirstOrDefault
         If obrazok IsNot Nothing Then
           ' The stream is built here, while the unit of work is still open.
           t = New Tuple(Of IO.MemoryStream, String)(obrazok.VratStream(), obrazok.TypSuboru)

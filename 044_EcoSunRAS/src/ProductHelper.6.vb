@@ -19,7 +19,7 @@ Partial Public Class ProductHelper
     Private Sub PridajMozneVyrobit(s As ProductStock, katalog As Guid, uow As UnitOfWorkEcoSun)
         ' Only finished and assembled products get a count; for any other card type
         ' PossibleToProduce is left unchanged.
-        If s.Typ <> eTypKarty.VyrobokKomplet AndAlso s.Typ <> eTypKarty.VyrobokZostava Then Exit Sub
+        If s.Typ <> eTypKarty.Výrobok AndAlso s.Typ <> eTypKarty.Sada Then Exit Sub
 
         Dim pocet As Decimal = 0
         ' Liberty counts by the stock of the main component, Samtek by the scarcest component.

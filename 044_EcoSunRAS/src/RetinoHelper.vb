@@ -37,7 +37,7 @@ Public Class RetinoHelper
 	Private Sub NastavVrat(ByRef vrat As Tuple(Of OrderWriteResult, ErrorResult), c As Retino, dokladOid As Guid, jeError As Boolean, sprava As String, spravUdalost As Boolean)
 		sprava = $"{c.credit_note.order_id} - {sprava}"
 		vrat.Item1.OasisOrderId = dokladOid
-		vrat.Item2.ErrorCode = If(jeError, eErrorCode.ServerError, eErrorCode.None)
+		vrat.Item2.ErrorCode = If(jeError, eErrorCode.Unexpected, eErrorCode.OK)
 		vrat.Item2.ErrorMessage = sprava
 		If spravUdalost Then SpravWebObchodUdalost(sprava, c, jeError)
 	End Sub
@@ -94,7 +94,7 @@ Public Class RetinoHelper
 				If typ Is Nothing Then typ = objHelper.DajTypDokladu(uow, dp.WebObchod.ObjImpTypDokladu)
 				c = OrderHelper.KonvertujObjektNaKorektneRetazne(dp, c)
 				dobropis.Typ = typ
-				dobropis.StavOBJ = tDokladOPF.eStavObjednavky.Odoslana
+				dobropis.StavOBJ = tDokladOPF.eStavObjednavky.Expedovana
 				dobropis.Zdroj = eZdrojOBJD.Eshop
 				dobropis.OBJ = True
 				dobropis.Datum = c.created_at
@@ -106,7 +106,7 @@ Public Class RetinoHelper
 
 				If Not PridajOdberatela(c, dobropis, vrat) Then spracujPoloziku = False
 
-				dobropis.FormaUhrady = eFormaUhrady.Dobierka
+				dobropis.FormaUhrady = eFormaUhrady.DOB
 
 				If Not PridajPolozky(c, dobropis, Nothing, vrat, False) Then spracujPoloziku = False
 
@@ -220,7 +220,7 @@ Public Class RetinoHelper
 			' SK credit notes skip NastavKurz; only CZ ones get a rate for the given currency.
 			If krajina <> eRetinoKrajina.SK Then NastavKurz(c.credit_note.currency, dobropisDok)
 			dobropisDok.Zdroj = eZdrojOBJD.Eshop
-			dobropisDok.FormaUhrady = eFormaUhrady.Neurcena
+			dobropisDok.FormaUhrady = eFormaUhrady.Iná
 			dobropisDok.CisloExternejOBJ = c.credit_note.order_id
 			' Keeps both identifiers when they differ, e.g. order_id "12345" and
 			' variable_symbol "987" give "12345+987".
@@ -487,7 +487,7 @@ Public Class RetinoHelper
 		' Returns a service line whose number starts with the prefix only if it is the only
 		' such line; none or several give Nothing.
 		Dim nasliSaPomocnePolozky As Func(Of tDoklad, String, tPol) = Function(dokl, cislo)
-																		  Dim p As IEnumerable(Of tPol) = From poz As tPol In dokl.PolozkyBase Where (ExtensionsString.IsNotEmpty(poz.Cislo) AndAlso poz.Cislo.StartsWith(cislo) OrElse poz.Katalog.Cislo.StartsWith(cislo)) AndAlso poz.Katalog.Charakter = eCharakterKarty.Sluzba
+																		  Dim p As IEnumerable(Of tPol) = From poz As tPol In dokl.PolozkyBase Where (ExtensionsString.IsNotEmpty(poz.Cislo) AndAlso poz.Cislo.StartsWith(cislo) OrElse poz.Katalog.Cislo.StartsWith(cislo)) AndAlso poz.Katalog.Charakter = eCharakterKarty.Neskladová
 																		  If p IsNot Nothing AndAlso p.Count = 1 Then
 																			  Return p.FirstOrDefault
 																		  Else
@@ -495,7 +495,7 @@ Public Class RetinoHelper
 																		  End If
 																	  End Function
 		' Counts goods lines only, leaving out shipping, coupon and service lines.
-		Dim pocetPoloziek As Func(Of tDoklad, Integer) = Function(dokl) (From p As tPol In dokl.PolozkyBase Where (Not ExtensionsString.IsNotEmpty(p.Cislo) OrElse Not p.Cislo.StartsWith(DOPRAVA_ID_)) AndAlso Not p.Katalog.Cislo.StartsWith(DOPRAVA_ID_) AndAlso (Not ExtensionsString.IsNotEmpty(p.Cislo) OrElse Not p.Cislo.StartsWith(kupon_zlava)) AndAlso Not p.Katalog.Cislo.StartsWith(kupon_zlava) AndAlso Not p.Katalog.Charakter = eCharakterKarty.Sluzba).Count
+		Dim pocetPoloziek As Func(Of tDoklad, Integer) = Function(dokl) (From p As tPol In dokl.PolozkyBase Where (Not ExtensionsString.IsNotEmpty(p.Cislo) OrElse Not p.Cislo.StartsWith(DOPRAVA_ID_)) AndAlso Not p.Katalog.Cislo.StartsWith(DOPRAVA_ID_) AndAlso (Not ExtensionsString.IsNotEmpty(p.Cislo) OrElse Not p.Cislo.StartsWith(kupon_zlava)) AndAlso Not p.Katalog.Cislo.StartsWith(kupon_zlava) AndAlso Not p.Katalog.Charakter = eCharakterKarty.Neskladová).Count
 		Dim najdiLinku As Func(Of String, Line) = Function(number) As Line
 													  Dim polPovodnej As tPol = nasliSaPomocnePolozky(povodnyDoklad, number)
 													  Dim polAktualnej As tPol = nasliSaPomocnePolozky(d, number)

@@ -159,7 +159,7 @@ Public Class clsCenyStav1
                 Return Vrat
             End If
             Dim ZakazniciOZVrat As New List(Of clsOrganizacia)
-            For Each org In ZakazniciCenniky
+            For Each org As clsOrganizacia In ZakazniciCenniky
                 ' A price-list row matches either the organisation, or its premise when the
                 ' customer has one.
                 Dim ToObsahujeKatalog As Boolean = ZakazniciKatalogy.Where(Function(p) (p.Organizacia = org.Oid OrElse (org.OidPrevadzka <> Guid.Empty AndAlso p.Prevadzka = org.OidPrevadzka)) And p.Katalog = Katalog.Oid).Any
@@ -269,7 +269,7 @@ Public Class clsCenyStav1
         TovarovoOdbZlavy.AddRange(vsetkyZlavy)
 
         'Pre kazdeho Odberatela vypocitaj cenu !OdberatelaObsahuje cenu
-        For Each org In zoznam
+        For Each org As clsOrganizacia In zoznam
             Dim BolaLokalnaUplatnena As Boolean = False
             Dim BolaIcUplatnena As Boolean = False
 
@@ -548,11 +548,11 @@ Public Class clsCenyStav1
 
         ' In VB And binds tighter than Or, so the date window applies only to planned price lists;
         ' a confirmed valid list counts whatever its dates.
-        Dim CennikKatalog = From o In Uow.Query(Of tCennikPolozka)() Where o.Katalog.WebObchod And o.Katalog.WebObchody.Contains(WebZaznam.Oid.ToString) And o.Cennik.Typ = eCennikTyp.Ceny0 And (o.Cennik.Platnost = eCennikPlatnost.PotvrdenaPlatna Or o.Cennik.Platnost = eCennikPlatnost.PotvrdenaPlanovana And o.Cennik.DatumOd.Date <= Today And o.Cennik.DatumDo.Date >= Today)
+        Dim CennikKatalog = From o In Uow.Query(Of tCennikPolozka)() Where o.Katalog.WebObchod And o.Katalog.WebObchody.Contains(WebZaznam.Oid.ToString) And o.Cennik.Typ = tCennik.eTypCennika.Na_zákazníka And (o.Cennik.Platnost = tCennik.ePlatnost.Platný Or o.Cennik.Platnost = tCennik.ePlatnost.Platný_Od_Do And o.Cennik.DatumOd.Date <= Today And o.Cennik.DatumDo.Date >= Today)
 
-        Dim CennikOrganizacia = From o In Uow.Query(Of tCennikOrganizacia)() Where o.Cennik.Typ = eCennikTyp.Ceny0 And (o.Cennik.Platnost = eCennikPlatnost.PotvrdenaPlatna Or o.Cennik.Platnost = eCennikPlatnost.PotvrdenaPlanovana And o.Cennik.DatumOd.Date <= Today And o.Cennik.DatumDo.Date >= Today)
+        Dim CennikOrganizacia = From o In Uow.Query(Of tCennikOrganizacia)() Where o.Cennik.Typ = tCennik.eTypCennika.Na_zákazníka And (o.Cennik.Platnost = tCennik.ePlatnost.Platný Or o.Cennik.Platnost = tCennik.ePlatnost.Platný_Od_Do And o.Cennik.DatumOd.Date <= Today And o.Cennik.DatumDo.Date >= Today)
 
-        Dim KomponentCennikKatalog = From o In Uow.Query(Of tCennikPolozka)() Where o.Katalog.WebObchod And o.Katalog.WebObchody.Contains(WebZaznam.Oid.ToString) And o.Cennik.Typ = eCennikTyp.Ceny10 And (o.Cennik.Platnost = eCennikPlatnost.PotvrdenaPlatna Or o.Cennik.Platnost = eCennikPlatnost.PotvrdenaPlanovana And o.Cennik.DatumOd.Date <= Today And o.Cennik.DatumDo.Date >= Today)
+        Dim KomponentCennikKatalog = From o In Uow.Query(Of tCennikPolozka)() Where o.Katalog.WebObchod And o.Katalog.WebObchody.Contains(WebZaznam.Oid.ToString) And o.Cennik.Typ = tCennik.eTypCennika.Všeobecný_akcia_leták And (o.Cennik.Platnost = tCennik.ePlatnost.Platný Or o.Cennik.Platnost = tCennik.ePlatnost.Platný_Od_Do And o.Cennik.DatumOd.Date <= Today And o.Cennik.DatumDo.Date >= Today)
 
 
         Dim ZakazniciKatalogy1 = (From p In CennikKatalog Select cennik = p.Cennik.Oid, katalog = p.Katalog.Oid).ToList
