@@ -100,37 +100,37 @@ Public Class DorraTixHelper
                 _ZoznamKartaViewPropertiesNeviazany = pNeviazany
                 _ZoznamKartaViewProperties = New List(Of String())
                 _ZoznamKartaViewProperties.Add(New String() {NameOf(tKarta.Oid), NameOf(tKarta.Oid)})
-                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.Oid)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.Oid)}"})
-                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.Cislo)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.Cislo)}"})
-                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.Nazov)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.Nazov)}"})
-                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.EAN)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.EAN)}"})
-                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.MJ)}.{NameOf(tMeasureUnit.Kod)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.MJ)}.{NameOf(tMeasureUnit.Kod)}"})
-                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.JKPOV)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.JKPOV)}"})
+                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Oid)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Oid)}"})
+                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Cislo)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Cislo)}"})
+                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Nazov)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Nazov)}"})
+                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.EAN)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.EAN)}"})
+                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.MJ)}.{NameOf(tMJ.Kod)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.MJ)}.{NameOf(tMJ.Kod)}"})
+                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.JKPOV)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.JKPOV)}"})
                 _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Stav)}", $"{NameOf(tKarta.Stav)}"})
-                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Sklad)}.{NameOf(tKarta.Sklad.Cislo)}", $"{NameOf(tKarta.Sklad)}.{NameOf(tKarta.Sklad.Cislo)}"})
-                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.MaSarze)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.MaSarze)}"})
-                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.MaVyrobneCisla)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.MaVyrobneCisla)}"})
+                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Sklad)}.{NameOf(tSklad.Cislo)}", $"{NameOf(tKarta.Sklad)}.{NameOf(tSklad.Cislo)}"})
+                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.MaSarze)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.MaSarze)}"})
+                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.MaVyrobneCisla)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.MaVyrobneCisla)}"})
                 _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.SkladovaPozicia)}.{NameOf(tSkladovaPozicia.Nazov)}", $"{NameOf(tKarta.SkladovaPozicia)}.{NameOf(tSkladovaPozicia.Nazov)}"})
                 ' The unit constant is exposed under the unit's own path, which is the name read
                 ' for PrijmovaMJ and VydajovaMJ.
-                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.PrijmovaMJ)}.{NameOf(tMjPV.Konstanta)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.PrijmovaMJ)}"})
-                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.VydajovaMJ)}.{NameOf(tMjPV.Konstanta)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.VydajovaMJ)}"})
+                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.PrijmovaMJ)}.{NameOf(tMjPV.Konstanta)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.PrijmovaMJ)}"})
+                _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.VydajovaMJ)}.{NameOf(tMjPV.Konstanta)}", $"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.VydajovaMJ)}"})
                 _ZoznamKartaViewProperties.Add(New String() {"ObjectType.TypeName", "ObjectType"})
                 ' For unbound warehouses the purchase and sale prices come from the card, not the
                 ' catalog. The price number goes into the property name: a price type of value 3
                 ' reads "CenaBezDph3Neviazana".
                 If pNeviazany Then
-                    _ZoznamKartaViewProperties.Add(New String() {NameOf(tKarta.CenaNakupBezDphNeviazana), "CenaBezNakup"})
-                    _ZoznamKartaViewProperties.Add(New String() {NameOf(tKarta.CenaNakupSDphNeviazana), "CenaDphNakup"})
+                    _ZoznamKartaViewProperties.Add(New String() {NameOf(tKarta.CenaNakupBezDph), "CenaBezNakup"})
+                    _ZoznamKartaViewProperties.Add(New String() {NameOf(tKarta.CenaNakupSDph), "CenaDphNakup"})
                     _ZoznamKartaViewProperties.Add(New String() {$"CenaBezDph{CInt(pAkaCena)}Neviazana", "CenaBezPredaj"})
                     _ZoznamKartaViewProperties.Add(New String() {$"CenaDph{CInt(pAkaCena)}Neviazana", "CenaDphPredaj"})
-                    _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.CenaPriem12)}", "CenaSkladova"})
+                    _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.CenaPriem12)}", "CenaSkladova"})
                 Else
-                    _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.CenaNakupBezDph)}", "CenaBezNakup"})
-                    _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.CenaNakupSDph)}", "CenaDphNakup"})
+                    _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.CenaNakupBezDph)}", "CenaBezNakup"})
+                    _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.CenaNakupSDph)}", "CenaDphNakup"})
                     _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.CenaBezDph{CInt(pAkaCena)}", "CenaBezPredaj"})
                     _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.CenaDph{CInt(pAkaCena)}", "CenaDphPredaj"})
-                    _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.CenaPriem12)}", "CenaSkladova"})
+                    _ZoznamKartaViewProperties.Add(New String() {$"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.CenaPriem12)}", "CenaSkladova"})
                 End If
             End If
             Return _ZoznamKartaViewProperties
@@ -163,14 +163,14 @@ Public Class DorraTixHelper
         ' Price types outside Standard to Cena8 fall back to Standard, so the property names built
         ' from the number stay within that range.
         Select Case pAkaCena
-            Case eAkaCenaTyp.Standard To eAkaCenaTyp.Cena8
-            Case Else : pAkaCena = eAkaCenaTyp.Standard
+            Case eAkaCenaTyp.Cena_1 To eAkaCenaTyp.Cena_8
+            Case Else : pAkaCena = eAkaCenaTyp.Cena_1
         End Select
 
         Dim vw As XpViewSun = New XpViewSun(pKarta.Uow,
                                      GetType(tKarta),
                                      String.Empty,
-                                     CriteriaOperator.Parse($"({NameOf(tKarta.Oid)} = ?) And ({NameOf(tKarta.Sklad)}.{NameOf(tKarta.Sklad.Oid)} = ?)",
+                                     CriteriaOperator.Parse($"({NameOf(tKarta.Oid)} = ?) And ({NameOf(tKarta.Sklad)}.{NameOf(tSklad.Oid)} = ?)",
                                                                  pKarta.Oid, pKarta.Sklad.Oid))
         For Each p As String() In ZoznamKartaViewProperties(pAkaCena, pKarta.Sklad.Neviazany)
             vw.Properties.Add(VratViewProperty(p(0), p(1)))
@@ -184,20 +184,20 @@ Public Class DorraTixHelper
         Dim vrtResult As String = String.Empty
         Dim temp As Decimal
         Select Case pPole
-            Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleKarty.CenaBezPredaj : vrtResult = Convert.ToDecimal(pKartaVR.Item("CenaBezPredaj")).ToStringInvariant(2, 2)
-            Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleKarty.CenaDphPredaj : vrtResult = Convert.ToDecimal(pKartaVR.Item("CenaDphPredaj")).ToStringInvariant(2, 2)
-            Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleKarty.CenaBezNakup : vrtResult = Convert.ToDecimal(pKartaVR.Item("CenaBezNakup")).ToStringInvariant(2, 2)
-            Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleKarty.CenaDphNakup : vrtResult = Convert.ToDecimal(pKartaVR.Item("CenaDphNakup")).ToStringInvariant(2, 2)
+            Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleKarty.CenaPredajnaBez : vrtResult = Convert.ToDecimal(pKartaVR.Item("CenaBezPredaj")).ToStringInvariant(2, 2)
+            Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleKarty.CenaPredajna : vrtResult = Convert.ToDecimal(pKartaVR.Item("CenaDphPredaj")).ToStringInvariant(2, 2)
+            Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleKarty.CenaNakupnaBez : vrtResult = Convert.ToDecimal(pKartaVR.Item("CenaBezNakup")).ToStringInvariant(2, 2)
+            Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleKarty.CenaNakupna : vrtResult = Convert.ToDecimal(pKartaVR.Item("CenaDphNakup")).ToStringInvariant(2, 2)
             Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleKarty.CenaSkladova : vrtResult = Convert.ToDecimal(pKartaVR.Item("CenaSkladova")).ToStringInvariant(2, 2)
-            Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleKarty.JKPOV : vrtResult = If(pKartaVR.Item($"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.JKPOV)}"), String.Empty).ToString
-            Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleKarty.PrijmovaMJ
-                temp = Convert.ToDecimal(pKartaVR.Item($"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.PrijmovaMJ)}"))
+            Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleKarty.JKPOV : vrtResult = If(pKartaVR.Item($"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.JKPOV)}"), String.Empty).ToString
+            Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleKarty.MjPrijmova
+                temp = Convert.ToDecimal(pKartaVR.Item($"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.PrijmovaMJ)}"))
                 ' A zero unit constant is sent as 1, so the terminal never receives a zero
                 ' multiplier.
                 temp = If(temp <> 0, temp, 1)
                 vrtResult = temp.ToStringInvariant(-1, -1)
-            Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleKarty.VydajovaMJ
-                temp = Convert.ToDecimal(pKartaVR.Item($"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.VydajovaMJ)}"))
+            Case tNastaveniaEcoSunPocitac.eAndroidDorratixVolitelnePoleKarty.MjVydajova
+                temp = Convert.ToDecimal(pKartaVR.Item($"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.VydajovaMJ)}"))
                 temp = If(temp <> 0, temp, 1)
                 vrtResult = temp.ToStringInvariant(-1, -1)
             Case Else : vrtResult = String.Empty
@@ -385,7 +385,7 @@ Public Class DorraTixHelper
 
         If pPolozka.SkladKarta?.Sklad Is Nothing OrElse pPolozka.Katalog Is Nothing Then Return Nothing
 
-        If pPolozka.SkladKarta.Typ = eTypKarty.Vyrobok Or pPolozka.SkladKarta.Typ = eTypKarty.Sada Then
+        If pPolozka.SkladKarta.Typ = eTypKarty.Výrobok Or pPolozka.SkladKarta.Typ = eTypKarty.Sada Then
             For Each komp As tKomponentar In pPolozka.SkladKarta.Komponenty
                 Dim TerminalKod As String = String.Empty
                 Dim EanKod As String = String.Empty
@@ -484,7 +484,7 @@ Public Class DorraTixHelper
                 Next
                 ' Production orders are flagged with the same state as the SPVP mode.
                 Doklad.StiahnutyScan = True
-                Doklad.StiahnutyScanStav = tDoklad.eStavStiahnutyScan.SkladovePozicieVP
+                Doklad.StiahnutyScanStav = tDoklad.eStavStiahnutyScan.StiahnutyVP
                 Doklad.NazovStiahnutyScan = pNazovZariadenia
                 uow.CommitChanges()
             End If
@@ -571,7 +571,7 @@ Public Class DorraTixHelper
             If Polo.Prijem_mj <> 0 Then Kusy = Polo.Prijem_mj
             ' If both are non-zero, the issue quantity wins.
             If Polo.Vydaj_mj <> 0 Then Kusy = Polo.Vydaj_mj
-            ZoznamPolozkaPozicia.Add(New clsPoziciaPolozka With {.Pozicia = $"{constOrderPrefix}{Polo.PoradieRiadku}", .Polozka = Polo, .Kusy = Kusy})
+            ZoznamPolozkaPozicia.Add(New clsPoziciaPolozka With {.Pozicia = $"{constOrderPrefix}{Polo.iPoradieRiadku}", .Polozka = Polo, .Kusy = Kusy})
         Next
 
         ZoznamPolozkaPozicia.Sort(Function(x, y) String.Compare(x.Pozicia, y.Pozicia))
@@ -623,7 +623,7 @@ Public Class DorraTixHelper
                     Kusy = 0
                     If Polo.Prijem_mj <> 0 Then Kusy = Polo.Prijem_mj
                     If Polo.Vydaj_mj <> 0 Then Kusy = Polo.Vydaj_mj
-                    ZoznamPolozkaPozicia.Add(New clsPoziciaPolozka With {.Pozicia = $"{constOrderPrefix}{Polo.PoradieRiadku}", .Polozka = Polo, .Kusy = Kusy})
+                    ZoznamPolozkaPozicia.Add(New clsPoziciaPolozka With {.Pozicia = $"{constOrderPrefix}{Polo.iPoradieRiadku}", .Polozka = Polo, .Kusy = Kusy})
                 Next
 
                 For Each PolPoz As clsPoziciaPolozka In ZoznamPolozkaPozicia.OrderBy(Function(x) x.Pozicia)
@@ -634,7 +634,7 @@ Public Class DorraTixHelper
                 Next
 
                 Doklad.StiahnutyScan = True
-                Doklad.StiahnutyScanStav = tDoklad.eStavStiahnutyScan.SkladovePozicieVP
+                Doklad.StiahnutyScanStav = tDoklad.eStavStiahnutyScan.StiahnutyVP
                 Doklad.NazovStiahnutyScan = pNazovZariadenia
                 uow.CommitChanges()
             End If
@@ -667,7 +667,7 @@ Public Class DorraTixHelper
                     If Not String.IsNullOrEmpty(Polo.SkladKarta.SkladovaPozicia?.Nazov) Then
                         ZoznamPolozkaPozicia.Add(New clsPoziciaPolozka With {.Pozicia = Polo.SkladKarta.SkladovaPozicia.Nazov.Trim, .Polozka = Polo, .Kusy = Polo.Vydaj_mj})
                     Else
-                        ZoznamPolozkaPozicia.Add(New clsPoziciaPolozka With {.Pozicia = $"{constOrderPrefix}{Polo.PoradieRiadku}", .Polozka = Polo, .Kusy = Polo.Vydaj_mj})
+                        ZoznamPolozkaPozicia.Add(New clsPoziciaPolozka With {.Pozicia = $"{constOrderPrefix}{Polo.iPoradieRiadku}", .Polozka = Polo, .Kusy = Polo.Vydaj_mj})
                     End If
                     If Not String.IsNullOrEmpty(Polo.SkladKarta.SkladovaPozicia2?.Nazov) Then
                         ' The second position row carries the line's full issue quantity, the same
@@ -679,7 +679,7 @@ Public Class DorraTixHelper
                 ' The documents are only flagged here. They are saved once by the commit after all
                 ' rows are built.
                 Doklad.StiahnutyScan = True
-                Doklad.StiahnutyScanStav = tDoklad.eStavStiahnutyScan.VyskladnenieDavky
+                Doklad.StiahnutyScanStav = tDoklad.eStavStiahnutyScan.VyskladnenyDL
                 Doklad.NazovStiahnutyScan = pNazovZariadenia
             Next
 
@@ -852,9 +852,9 @@ Public Class DorraTixHelper
 
             Select Case cast1
                 Case "SPDL"
-                    vrtResult = GetDocumentStockPosition(prefix, cast2, tDoklad.eStavStiahnutyScan.SkladovePozicieDL, nazovZariadenia)
+                    vrtResult = GetDocumentStockPosition(prefix, cast2, tDoklad.eStavStiahnutyScan.StiahnutyDL, nazovZariadenia)
                 Case "SPFA"
-                    vrtResult = GetDocumentStockPosition(prefix, cast2, tDoklad.eStavStiahnutyScan.SkladovePozicieFA, nazovZariadenia)
+                    vrtResult = GetDocumentStockPosition(prefix, cast2, tDoklad.eStavStiahnutyScan.StiahnutaFA, nazovZariadenia)
                 Case "SPVP" 'Viacnasobne SP na polozke
                     vrtResult = GetDocumentStockPositionMulti(prefix, nazovZariadenia)
                 Case "PRKO"
