@@ -38,6 +38,14 @@ Public NotInheritable Class ApiHelper
         Return Controller.Request.CreateErrorResponse(HttpStatusCode.InternalServerError, ex.Message)
     End Function
 
+    ''' <summary> The answer for a helper's write: 200 with what was written, or 400 with the helper's error (code and message). </summary>
+    Public Shared Function GetWriteResponse(Of T)(Controller As ApiController, Vysledok As Tuple(Of T, ErrorResult)) As HttpResponseMessage
+        If Vysledok.Item2 Is Nothing OrElse Vysledok.Item2.ErrorCode = eErrorCode.OK Then
+            Return Controller.Request.CreateResponse(HttpStatusCode.OK, Vysledok.Item1)
+        End If
+        Return Controller.Request.CreateResponse(HttpStatusCode.BadRequest, Vysledok.Item2)
+    End Function
+
     ''' <summary> The media type of a document by its file name's extension. </summary>
     Public Shared Function GetContentType(Subor As String) As MediaTypeHeaderValue
         Return New MediaTypeHeaderValue(System.Web.MimeMapping.GetMimeMapping(Subor))

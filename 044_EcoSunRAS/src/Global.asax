@@ -1,0 +1,1 @@
+<%@ Application Inherits="EcoSunRAS.WebApiApplication" %>
