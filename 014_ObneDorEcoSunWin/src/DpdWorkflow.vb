@@ -98,7 +98,7 @@ Public Module DpdWorkflow
         Return $"Doklad '{doklad.LogString}' - {message}"
     End Function
 
-    Private Sub PosliEmail(ade As AplikaciaDataEcosun, myLogger As ILogger, ecoSunPdfService As IEcoSunPdfService, doklad As tDoklad, naPozadi As Boolean)
+    Private Sub PosliEmail(ade As AplikaciaDataEcosun, myLogger As EcoSun.Data.ILogger, ecoSunPdfService As IEcoSunPdfService, doklad As tDoklad, naPozadi As Boolean)
 
         Try
             Dim SablonaMail As String = doklad.Typ.MailSablona2
@@ -181,12 +181,12 @@ Public Module DpdWorkflow
     ''' <summary>
     ''' Sends synchronously (naPozadi False).
     ''' </summary>
-    Public Sub SpracujDoklady(ade As AplikaciaDataEcosun, myLogger As ILogger, ecoSunPdfService As IEcoSunPdfService,
+    Public Sub SpracujDoklady(ade As AplikaciaDataEcosun, myLogger As EcoSun.Data.ILogger, ecoSunPdfService As IEcoSunPdfService,
                               doklady As IReadOnlyCollection(Of tDoklad))
         SpracujDoklady(ade, myLogger, ecoSunPdfService, doklady, False)
     End Sub
 
-    Public Sub SpracujDoklady(ade As AplikaciaDataEcosun, myLogger As ILogger, ecoSunPdfService As IEcoSunPdfService,
+    Public Sub SpracujDoklady(ade As AplikaciaDataEcosun, myLogger As EcoSun.Data.ILogger, ecoSunPdfService As IEcoSunPdfService,
                               doklady As IReadOnlyCollection(Of tDoklad), naPozadi As Boolean)
 
         ' doklady?.Count > 0 is a Nullable Boolean, Nothing when doklady is Nothing; the outer If

@@ -49,7 +49,7 @@ Public Class EditKategoriaPripadu
     End Sub
 
     Private Sub LoadInitControls()
-        BLookUpEditTyp.EditValue = eTypPripadu.eObvazny
+        BLookUpEditTyp.EditValue = eTypPripadu.Obchod
         BTextEditNazov.Select()
     End Sub
 

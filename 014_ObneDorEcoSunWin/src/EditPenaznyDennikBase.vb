@@ -404,7 +404,7 @@ Public Class EditPenaznyDennikBase
         End Select
         Me.BarStaticItemNadpis.Caption = topic
         If pgrpDoklad IsNot Nothing Then
-            If AplikaciaData.NastaveniaFw.Uzivatel.PruhNadpis <> NastaveniaUzivatela.ePruhNadpis.ZiadnyPruh Then
+            If AplikaciaData.NastaveniaFw.Uzivatel.PruhNadpis <> ePruhNadpis.ZiadnyPruh Then
                 pgrpDoklad.Text = "Základné údaje"
             Else
                 pgrpDoklad.Text = topic
@@ -680,7 +680,7 @@ Public Class EditPenaznyDennikBase
                 Case eDphTyp.Znížená
                     ' Reduced rates at Uroven Zakladna go to the first reduced band. All other
                     ' reduced rates go to the second.
-                    If pv.DphSadzba.Uroven = eDphUroven.Zakladna Then
+                    If pv.DphSadzba.Uroven = eDphUroven.Prvá Then
                         EditObjectPol.DphSadzbaZnizena = pv.DphSadzba
                         EditObjectPol.SpoluZnizena = EditObjectPol.Vydaj + EditObjectPol.Prijem
                     Else
@@ -830,10 +830,10 @@ Public Class EditPenaznyDennikBase
         Dim pv As eDphPV
         Select Case EditObjectPol.DennikDoklad.PV
             Case ePoklPohyb.Výdaj
-                pv = eDphPV.vydaje
+                pv = eDphPV.Daň_na_vstupe
 
             Case ePoklPohyb.Príjem
-                pv = eDphPV.Prijmy
+                pv = eDphPV.Daň_na_výstupe
 
             Case ePoklPohyb.Prevod
                 pv = eDphPV.neurcene

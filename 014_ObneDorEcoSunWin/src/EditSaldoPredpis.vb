@@ -138,9 +138,9 @@ Public Class EditSaldoPredpis
 
         If EditSaldo IsNot Nothing Then
             ' Agendas not listed here keep the designer label "An.účet".
-            If EditSaldo.Agenda = eSaldoAgenda.Pohladavky Or EditSaldo.Agenda = eSaldoAgenda.PreddavkyVyd Then
+            If EditSaldo.Agenda = eSaldoAgenda.Pohladavky Or EditSaldo.Agenda = eSaldoAgenda.PreddavkovéFaktúryVystavené Then
                 LayoutControlItemAnUcet.Text = "Účet MD"
-            ElseIf EditSaldo.Agenda = eSaldoAgenda.Zavazky Or EditSaldo.Agenda = eSaldoAgenda.PreddavkyPrij Then
+            ElseIf EditSaldo.Agenda = eSaldoAgenda.Zavazky Or EditSaldo.Agenda = eSaldoAgenda.PreddavkovéFaktúryPrijaté Then
                 LayoutControlItemAnUcet.Text = "Účet DL"
             End If
 

@@ -238,7 +238,7 @@ Partial Public Class EditSaldoUhrada
             ' agendas to the credit side. Any other agenda keeps the designer label.
             If EditSaldo.Agenda = eSaldoAgenda.Odberatelia Or EditSaldo.Agenda = eSaldoAgenda.DanoveRadenie Then
                 LayoutControlItemUcet.Text = "Účet MD"
-            ElseIf EditSaldo.Agenda = eSaldoAgenda.Dodavatelia Or EditSaldo.Agenda = eSaldoAgenda.OstatneDetailnePohladavky Then
+            ElseIf EditSaldo.Agenda = eSaldoAgenda.Dodavatelia Or EditSaldo.Agenda = eSaldoAgenda.InéPohľadávky Then
                 LayoutControlItemUcet.Text = "Účet DL"
             End If
         End If
@@ -262,7 +262,7 @@ Partial Public Class EditSaldoUhrada
     End Function
     Private Sub ZobrazCheckPreddavok()
         ' The option to exclude a payment from advances applies only to these two agendas.
-        If EditSaldo.Agenda = eSaldoAgenda.OstatneDetailnePohladavky Or EditSaldo.Agenda = eSaldoAgenda.DanoveRadenie Then
+        If EditSaldo.Agenda = eSaldoAgenda.InéPohľadávky Or EditSaldo.Agenda = eSaldoAgenda.DanoveRadenie Then
             BLayoutControlItemNedavatDoPreddavku.ContentVisible = True
         Else
             BLayoutControlItemNedavatDoPreddavku.ContentVisible = False

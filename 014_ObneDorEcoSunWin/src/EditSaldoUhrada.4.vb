@@ -272,10 +272,10 @@ Partial Public Class EditSaldoUhrada
             ' type gets nothing.
             Select Case polozka.Saldo.Typ
                 Case eTypNorritec.Pohľadávky
-                    typ = eTpoh.FaktPreddavkoveVystavene
+                    typ = eTpoh.PDFV
                     doklad = "vystavenú"
                 Case eTypNorritec.Záväzky
-                    typ = eTpoh.FaktPreddavkovePrijate
+                    typ = eTpoh.PDFD
                     doklad = "došlú"
                 Case Else
                     Return

@@ -389,7 +389,7 @@ Partial Public Class EditSaldoUhrada
         If typ = eFormaUhrady.PlatobnaKarta Then
             ' Only a warning; the card payment is still accepted.
             If ADE.Licencie.AppSHOP AndAlso
-               Not ADE.Nastavenia.PocitacShop.FiscalTyp = FiscalEcoSun.eTypFiscal.Ziadny AndAlso
+               Not ADE.Nastavenia.PocitacShop.FiscalTyp = FiscalEcoSun.eTypFiscal.Nedefinovany AndAlso
                EditSaldo?.Typ = eTypNorritec.SHOP Then
                 Info.Oznam(
                                 "POZOR, týmto spôsobom nie je možné (minimálne cez SHOP) robiť kombinované úhrady (napr. časť úhrady platobnou kartou, časť hotovosťou). Kvôli stĺpcom pre účtovníctvo odporúčame zatiaľ iba hotovostné." &

@@ -64,6 +64,8 @@ Public Enum ePoslatMailing
     <Fw.Data.DescriptionEN("To selected")> Oznacenym
     <Fw.Data.DescriptionEN("To all")> Vsetkym
     <Fw.Data.DescriptionEN("To selected for offline")> VybranymPreOffline
+    ' r5e: not sent (uPanelGridMailingZoznam)
+    <Fw.Data.DescriptionEN("None")> Nic = 3
 End Enum
 
 Public Enum eCoDatUcet

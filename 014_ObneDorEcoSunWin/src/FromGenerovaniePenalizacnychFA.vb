@@ -93,7 +93,7 @@ Public Class FromGenerovaniePenalizacnychFA
         SpolFun.BindXpoDateEdit(EditParametreFAVyhotovenie, NameOf(DataObjectParamPenalFaktury.DatumVyhotovenia), _dataObjectParamPenalFaktury, Date.Now, DataSourceUpdateMode.OnPropertyChanged)
 
         ' Invoice types are limited to those whose movement Tpoh is eTpoh.FaktVydane.
-        Dim ViewTypovFaktur As XpViewSun = DataSpolFun.GetView(Of tDokladTyp)(_uow, CriteriaOperator.Parse($"{NameOf(tDokladTyp.TypPohybu)}.{NameOf(tDokladTypBase.TypPohybu.Tpoh)} = ?", eTpoh.FaktVydane), Nothing)
+        Dim ViewTypovFaktur As XpViewSun = DataSpolFun.GetView(Of tDokladTyp)(_uow, CriteriaOperator.Parse($"{NameOf(tDokladTyp.TypPohybu)}.{NameOf(tDokladTypBase.TypPohybu.Tpoh)} = ?", eTpoh.VE), Nothing)
         SpolFun.BindXpoLookupView(EditParametreFATypFaktury, NameOf(tDokladTyp.Kod), ViewTypovFaktur, NameOf(DataObjectParamPenalFaktury.TypFaktury), New String() {NameOf(tDokladTyp.Kod), NameOf(tDokladTyp.Nazov)}, _dataObjectParamPenalFaktury, 0, -1, "EditValueObject")
 
         Dim ViewMien As XpViewSun = DataSpolFun.GetView(Of tMena)(_uow, Nothing, New SortingCollection(New SortProperty(NameOf(tMena.KodMeny), DevExpress.Xpo.DB.SortingDirection.Ascending)))

@@ -82,7 +82,7 @@ Partial Class GridVyjazd
         Me.UPanelGridVyjazd.filteringUIContext = Nothing
         Me.UPanelGridVyjazd.FormatColumnsDict = Nothing
         Me.UPanelGridVyjazd.GridID = Nothing
-        Me.UPanelGridVyjazd.GridStatusBar = ObneDor.Fw.Win.enumGridStatusBar.EnGridStatusBarViewModel
+        Me.UPanelGridVyjazd.GridStatusBar = ObneDor.Fw.Win.Moznosti.Predvolene
         Me.UPanelGridVyjazd.IsLinqDatasource = False
         Me.UPanelGridVyjazd.jePrezeraciMod = False
         Me.UPanelGridVyjazd.LinqIFSource = Nothing

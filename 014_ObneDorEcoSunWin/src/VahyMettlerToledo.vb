@@ -12,7 +12,7 @@ Public Class VahyMettlerToledo
     Inherits Vahy
 
     Public Sub New(pADE As Data.AplikaciaDataEcosun)
-        MyBase.New(pADE)
+        MyBase.New(pADE, Nothing)
     End Sub
 
     Private TransUC3 As FileInfo
@@ -84,8 +84,8 @@ Public Class VahyMettlerToledo
         ' Prices are taken for today at selling price level B.
         Dim ceny As New CenyNaKarte(False)
         ceny.ZaDatum = Now.Date
-        ceny.CenovaHladina = eCenoveHladiny.B_CenaPredaja
-        ceny.CenaVypocet = eDphVypocet.Sadzba2
+        ceny.CenovaHladina = eCenoveHladiny.Cena_2
+        ceny.CenaVypocet = eDphVypocet.Zhora
         ceny.SkladNeviazany = sklad.Neviazany
         ceny.PripravPoliaPreCenuKarty(Uow)
         Uow.PomocnyObjekt = ceny

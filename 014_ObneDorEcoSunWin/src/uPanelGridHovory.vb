@@ -111,7 +111,7 @@ Partial Public Class uPanelGridHovory
 
     Public Sub SpustiImportHovorov(splashVisibility As Boolean)
         Select Case ADE.Nastavenia.Global.TypUstredne
-            Case eTypUstredne.Xapi_12x
+            Case eTypUstredne.Xapi
                 Dim pImportXapi As New ImportXapi(ADE)
                 pImportXapi.ImportHovorovOleDb(ADE, splashVisibility)
             Case eTypUstredne.Yeastar

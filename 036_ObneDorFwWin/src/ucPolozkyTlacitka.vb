@@ -23,6 +23,10 @@ Public Class ucPolozkyTlacitka
         Ďalší
         Predošlý
         Výmaz
+        ' r5e: the row functions EditPenaznyDennikBase names (new, copy, change of a row)
+        NovyP = 4
+        KopirujP = 5
+        ZmenaP = 6
     End Enum
 
     Public FuncNastavPrvkyPoNovom As Func(Of Boolean)

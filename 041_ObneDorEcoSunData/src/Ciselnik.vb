@@ -255,6 +255,13 @@ Public Class tSuvisiacaOrganizacia
       Protistrana = 2
       <DescriptionEN("Other")>
       Ostatné = 3
+      ' r5e: the further roles uPanelOrganizaciaTree shows
+      <DescriptionEN("Contractor")>
+      Zhotovitel = 4
+      <DescriptionEN("Orderer")>
+      Objednavatel = 5
+      <DescriptionEN("Insurer")>
+      Poistovna = 6
    End Enum
 #End Region
 

@@ -527,6 +527,8 @@ Public Enum eBiPrehladTyp 'BI_PrehladyHlavicka POLE TypPrehladu, 000160
     <Description("PAM9 - Dochádzka"), DescriptionEN("PAM9 - Attendance"), OrderByValue(1509)> Pam9 = 1509
     <Description("Vlastný prehľad"), DescriptionEN("Custom overview"), OrderByValue(9998)> User = 1000
     <Description("Združený prehľad"), DescriptionEN("Combined overview"), OrderByValue(9999)> Zdruzeny = 999
+    ' r5e: an unset type (0); uPanelGridBIZdruzene offers every overview but that
+    <Description("Nedefinovaný"), DescriptionEN("Undefined"), OrderByValue(0)> Nedefinovane = 0
 End Enum
 
 Public Enum eCalririoLabelFormat 'sdsCalririoLabels su dve tlače rôznej veľkosti

@@ -24,6 +24,7 @@ Public Enum eJUPV
     Neurčené = 0
     Príjem = 1
     Výdaj = 2
+    Oboje = 3 ' r5e: both directions (EditPenaznyDennikBase movement lookups)
 End Enum
 ''' <summary> 1. časť agendy účtovníctva - jednoduché účtovníctvo Pokladňa, Banka, Priebežná položka Ostatné (vrátane miezd), Sociálny fond </summary>
 Public Enum eJUagenda
@@ -32,6 +33,10 @@ Public Enum eJUagenda
     <Description("Iný príjem/iný výdaj")> InyPrijem_InyVydaj = 3
     <Description("Priebežná položka")> PriebeznaPolozka = 4
     <Description("Sociálny fond ")> SocialnyFond = 5
+    ' r5e: agendas VyberJuAgendaHelper/EditSaldoUhrada name
+    <Description("Dane - DPH")> DaneODPH = 6
+    <Description("Faktúry prijaté")> FakturyPrijate = 7
+    <Description("Peňažný denník")> PenaznyDennik = 8
 End Enum
 ''' <summary> 2. časť agendy účtovníctva - jednoduché účtovníctvo Pokladne, Banky, Priebežnej položky, Ostatné (vrátane miezd), Sociálny fond - účtovné pohyby </summary>
 Public Enum eJUpohyb
@@ -141,6 +146,9 @@ Public Enum eFormaUhrady
     <Description("Online zaplatené")> OnlineZaplatene = 90
     <Description("Online prevod na účet")> OnlinePrevodNaUcet = 91
     Iná = 99
+    ' r5e: EditSaldoUhrada: payments read from a GPC bank statement, and an unset form
+    <Description("GPC")> GPC = 100
+    <Description("Nedefinovaná")> Nedefinovane = 101
 End Enum
 Public Enum eFormaUhradyOrg
     ''' <summary>
@@ -522,6 +530,8 @@ End Enum
 Public Enum eDphPV
     <Description("Daň na vstupe")> Daň_na_vstupe = 100
     <Description("Daň na výstupe")> Daň_na_výstupe = 200
+    ' r5e: neither side; 0 is what EditPenaznyDennikBase's pv holds when no case sets it
+    <Description("Neurčené")> neurcene = 0
 End Enum
 
 Public Enum eDphPlatca

@@ -305,6 +305,9 @@ Public Enum eTypDealZakaz
     Partner = 0
     <ObneDor.Fw.Data.DescriptionEn("Customer")>
     Zákazník = 1
+    ' r5e: the suppliers tab of upanelDealer (the organisation is the partner's customer)
+    <ObneDor.Fw.Data.DescriptionEn("Suppliers")>
+    Dodavatelia = 2
 End Enum
 
 Public Enum eTypFilterDatum
@@ -387,6 +390,11 @@ Public Enum eTypUctu
     Podsúvahový
     <System.ComponentModel.Description("Z")>
     Začiatočný
+    ' r5e: the debit-side and credit-side accounts ZapisSaldoHelper tests
+    <System.ComponentModel.Description("MD")>
+    ucetMa = 9
+    <System.ComponentModel.Description("D")>
+    ucetDal = 10
 End Enum
 
 Public Enum eUctZavNapocet
@@ -421,6 +429,15 @@ Public Enum eTypNorritec
     PredfaktúryPohľadávky = 2
     <System.ComponentModel.Description("Záväzky z predfaktúr")>
     PredfaktúryZáväzky = -2
+    ' r5e: members EditSaldoUhrada/ZapisSaldoHelper name; overpayments keep the sign convention.
+    <System.ComponentModel.Description("Shop")>
+    SHOP = 3
+    <System.ComponentModel.Description("Preplatok pohľadávky")>
+    PohladavkaPretok = 4
+    <System.ComponentModel.Description("Preplatok záväzku")>
+    ZavazokPretok = -4
+    <System.ComponentModel.Description("Predpis")>
+    Predpis = 5
 End Enum
 
 Public Enum eTypUctZavJednotka
@@ -590,6 +607,11 @@ Public Enum eTypPripadu
     Ponuka = 6
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Servis - školenie")> <ObneDor.Fw.Data.DescriptionEn("Service - training")>
     ServisSkoleni = 7
+    ' r5e: risk cases (EditPripadProjekt) and cases made from mailed tickets (TicketModule); not offered in pickers.
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Riziko")> <ObneDor.Fw.Data.DescriptionEn("Risk")>
+    Risk = 8
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Tiket")> <ObneDor.Fw.Data.DescriptionEn("Ticket")>
+    Ticket = 9
 End Enum
 
 
@@ -643,6 +665,9 @@ Public Enum eTypPristupuZodpovedny
     Zodpovedný = 2
     <ObneDor.Fw.Data.DescriptionEn("Other responsible person")>
     ĎalšíZodpovedný = 3
+    ' r5e: the final requester (EditPripadProjekt locks the controls for it)
+    <ObneDor.Fw.Data.DescriptionEn("Final requester")>
+    ZadavatelFinalny = 4
 End Enum
 
 Public Enum eSuvisiaceKartyDoklady
@@ -693,6 +718,8 @@ Public Enum eTypKontacie
     KorekciaDPH
     KratenieDPH
     KoeficientDPH
+    ' r5e: manual rows of EditManualnaKontaciaFA
+    Manualne = 6
 End Enum
 
 Public Enum eTypDZ

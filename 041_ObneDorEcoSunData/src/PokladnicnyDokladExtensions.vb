@@ -8,6 +8,7 @@ Public Module PokladnicnyDokladExtensions
     ''' in the hundredths place, with digits 0-2 rounding down, 3-7 going to 5 and 8-9 rounding up.
     ''' For example, 1.23 gives 0.02 (to 1.25) and 1.28 gives 0.02 (to 1.30).
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension()>
     Public Function DajCentovyRozdiel(hodnota As Decimal) As Decimal
         Dim text As String = hodnota.ToString("N3")
         ' With three decimals, the last three characters are always decimal digits, so this takes

@@ -143,6 +143,7 @@ Public Enum ePoklPohyb
 	<ObneDor.Fw.Data.OrderByValue(1)> Príjem = 0
 	<ObneDor.Fw.Data.OrderByValue(2)> Výdaj = 1
 	<ObneDor.Fw.Data.OrderByValue(0)> Nič = 9
+	<ObneDor.Fw.Data.OrderByValue(3)> Prevod = 10 ' r5e: a transfer (EditPenaznyDennikBase)
 End Enum
 #End Region
 

@@ -11,6 +11,7 @@ Public Enum eJUprijmyVydavky
     <Description("Príjmy zvyšujúce základ dane")> PrijmyZvysujuceZakladDane = 4
     <Description("Priebežná položka")> PriebeznaPolozka = 5
     <Description("Sociálny fond nevykazovaný")> SocialnyFondNevykazovany = 6
+    <Description("Príjmy aj výdavky")> Oboje = 7 ' r5e: EditPenaznyDennikBase
 End Enum
 
 ''' <summary>
@@ -30,6 +31,9 @@ Public Enum eJuUplatnenieDPH
     <Description("Uplatniť")> Uplatniť = 0
     <Description("Neuplatnená v PD")> Neuplatnená_v_PD = 1
     <Description("Nie je DPH")> NieJeDPH = 2
+    ' r5e: EditPenaznyDennikBase/EditSaldoUhrada
+    <Description("DPH neplatca")> DPHneplatca = 3
+    <Description("Uplatniť v budúcom období")> UDPH_Buduce_Obdobie = 4
 End Enum
 
 Public Enum eJuPoradieRozuctovaniaUhrad
@@ -40,4 +44,5 @@ End Enum
 Public Enum eJuVypocetRozuctovaniaUhrad
     <Description("Pôvodný výpočet")> Povodny = 0
     <Description("Výpočet s evidenciou preplatku")> Novy = 1
+    <Description("Vlastný výpočet")> Vlastny = 2 ' r5e: EditPenaznyDennikBase
 End Enum

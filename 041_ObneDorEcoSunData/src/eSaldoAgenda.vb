@@ -26,4 +26,15 @@ Public Enum eSaldoAgenda
     InéPohľadávky = 6
     <Description("Iné záväzky")>
     InéZaväzky = -6
+    ' r5e: agendas EditSaldoPredpis/EditSaldoUhrada/ZapisSaldoHelper name; same sign convention.
+    <Description("Pohľadávky")>
+    Pohladavky = 7
+    <Description("Záväzky")>
+    Zavazky = -7
+    <Description("Odberatelia")>
+    Odberatelia = 8
+    <Description("Dodávatelia")>
+    Dodavatelia = -8
+    <Description("Daňové radenie")>
+    DanoveRadenie = 9
 End Enum

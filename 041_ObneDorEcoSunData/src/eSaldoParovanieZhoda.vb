@@ -27,4 +27,13 @@ Public Enum eSaldoParovanieZhoda
     ViacZaznamov = -1
     <Description("Predpis")>
     Predpis = 200
+    ' r5e: the matches ZapisSaldoHelper sets
+    <Description("Neznáma")>
+    NeznamaZhoda = 201
+    <Description("VS - rozdiel")>
+    Vs_rozdiel = 202
+    <Description("VS - denník vnútra (ODPFV)")>
+    VS_DennikVnutra_odpFV = 203
+    <Description("VS - denník vonku (výdajka FV)")>
+    VS_DennikVonku_vydajkaFV = 204
 End Enum

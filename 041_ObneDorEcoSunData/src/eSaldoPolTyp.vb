@@ -5,4 +5,8 @@ Public Enum eSaldoPolTyp
     Žiadny
     Úhrada
     Predpis
+    ' r5e: when a pre-posting writes to the ledger (ZapisDoNorritec): always, never, offset
+    Vzdy = 3
+    Nikdy = 4
+    Zapocitat = 5
 End Enum

@@ -35,4 +35,11 @@ Public Enum eWfsAgenda
     <DescriptionEN("Contract - invoice payment")> ZmluvaUhradaFaktura = 90
     <Description("Iná")>
     <DescriptionEN("Other")> iny = 999
+    ' r5e: the agendas EditWfsSablonyMailov names
+    <Description("Nevybraté")>
+    <DescriptionEN("Not selected")> Nevybrate = 1000
+    <Description("Bonus")>
+    <DescriptionEN("Bonus")> BonusGrid = 1001
+    <Description("Tabuľa")>
+    <DescriptionEN("Board")> TabulaTyp = 1002
 End Enum

@@ -58,6 +58,7 @@ Public Class tSablonaMail
 
         ObjednavkaZmenaDoprava = 111        ' posielaj dodací list.
         ObjednavkaZmenaStav = 121        ' posielaj dodací list.
+        Pri_automatickej_fakturacii = 131        ' r5e: GLSImportStavu, when the invoice is made automatically.
     End Enum
 
     <NonPersistent()> Public Shared EditForm As System.Type

@@ -22,7 +22,7 @@ Public Class GridElektrickeUTZ
         ' Toto volanie je vyžadované Návrhárom.
         InitializeComponent()
 
-        Dim nastavenia = CType(AplikaciaData, Data.AplikaciaDataSelnerix).Nastavenia
+        Dim nastavenia = CType(AplikaciaData, AplikaciaDataSelnerix).Nastavenia
         ' Only modes 1 and 3 rename the panel; any other value keeps the designer name
         ' "UPanelGridZariadenieUTZ". Keep this branch in step with the DC_Postfix branch in Load.
         If nastavenia.Global.SposobEvidencie = 1 Then
@@ -46,8 +46,8 @@ Public Class GridElektrickeUTZ
 
 #Region "Riadenie prvku"
     Private Sub GridSkupinaVTZ_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Dim oUow As New Data.UnitOfWorkSelneRix(AplikaciaData)
-        Dim nastavenia = CType(AplikaciaData, Data.AplikaciaDataSelnerix).Nastavenia
+        Dim oUow As New UnitOfWorkSelneRix(AplikaciaData)
+        Dim nastavenia = CType(AplikaciaData, AplikaciaDataSelnerix).Nastavenia
 
         ' Same mode values as in the constructor. Any other value leaves DC_Postfix as the
         ' designer's empty string.

@@ -35,7 +35,7 @@ Public Class GridSaldoPol
     Private Sub GridHS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If Fw.Base.Systemove.IsDesignMode Then Return
         UPanelGridSaldo.JeGridSaldoPolozkove = True
-        Dim uow As New Data.UnitOfWorkSelneRix(AplikaciaData)
+        Dim uow As New UnitOfWorkSelneRix(AplikaciaData)
 
         ' A passed item list is shown as given, without these access filters.
         If DataSource Is Nothing Then

@@ -37,7 +37,7 @@ Public Class Mailingy
 
         frm.Text = MLString.ml_string(2321, "Výber mailových adries:")
 
-        frm.UPanelGridVyber.BarButtonItemVyber1.Caption = MLString.ml_string(2322, My.Resources.Resources.Pro_Mailingy_VybratOznacene)
+        frm.UPanelGridVyber.BarButtonItemVyber1.Caption = MLString.ml_string(2322, Global.ObneDor.EcoSun.Win.My.Resources.Resources.Pro_Mailingy_VybratOznacene)
 
         MsgResult = frm.ShowDialog
 
@@ -51,14 +51,14 @@ Public Class Mailingy
                 ' The prompt appears only outside FreeRows mode and only above 100 selected rows.
                 ' Declining adds nothing.
                 If Not panel.Rezim = ePanelRezim.FreeRows And A.Length > 100 Then
-                    If Info.Yn(My.Resources.Resources.Pro_Mailingy_PriViacAko100ZaznamochJePreferovaneIchPridavatV) Then
+                    If Info.Yn(Global.ObneDor.EcoSun.Win.My.Resources.Resources.Pro_Mailingy_PriViacAko100ZaznamochJePreferovaneIchPridavatV) Then
                     Else
                         Exit Sub
                     End If
 
                 End If
 
-                AplikaciaWin.AktualizujProgress(My.Resources.Resources.Pro_Mailingy_PridavamAdresatovDoZoznamu,
+                AplikaciaWin.AktualizujProgress(Global.ObneDor.EcoSun.Win.My.Resources.Resources.Pro_Mailingy_PridavamAdresatovDoZoznamu,
                                              String.Empty, A.Length.ToString, -1, False, False)
                 I = 0
                 ' FreeRows mode writes through its own unit of work and commits in batches of 100.
@@ -79,7 +79,7 @@ Public Class Mailingy
                         ' started. For example, 250 selected rows commit at 100 and at 200, and
                         ' the last 50 are committed after the loop.
                         If cnt = 100 Then
-                            AplikaciaWin.AktualizujProgress(My.Resources.Resources.Pro_Mailingy_ZapisujemAdresatovDoZoznamu,
+                            AplikaciaWin.AktualizujProgress(Global.ObneDor.EcoSun.Win.My.Resources.Resources.Pro_Mailingy_ZapisujemAdresatovDoZoznamu,
                             A.Length.ToString & " / " & I.ToString, String.Empty, I, False, False)
                             Uow.CommitChanges()
                             Uow.Dispose()
@@ -90,7 +90,7 @@ Public Class Mailingy
                             ' to the disposed unit of work.
                             ParentObject = Uow.GetObjectByKey(panel.ParentObject.GetType, panel.ParentObject.Oid)
                             cnt = 0
-                            AplikaciaWin.AktualizujProgress(My.Resources.Resources.Pro_Mailingy_PridavamAdresatovDoZoznamu,
+                            AplikaciaWin.AktualizujProgress(Global.ObneDor.EcoSun.Win.My.Resources.Resources.Pro_Mailingy_PridavamAdresatovDoZoznamu,
                                                               A.Length.ToString & " / " & I.ToString, String.Empty, I, False, False)
                         End If
                         cnt += 1
@@ -146,7 +146,7 @@ Public Class Mailingy
                 '--- pridanie do zoznamu mailingov priamo cez datasource, nakolko existuje prepojenie na platny objekt v databaze ---
                 lZoznamMailov = New tMailZoznam(panel.Uow)
                 ' New mailing entries start as not sent.
-                lZoznamMailov.Stav = EnumStavMailingu.Neodoslany
+                lZoznamMailov.Stav = EnumStavMailingu.Pripravené
                 lZoznamMailov.WriteLog = False
                 lZoznamMailov.MailKontakt = lAdresa
                 CType(panel.ParentObject, tMailing).ZoznamMailov.Add(lZoznamMailov)
@@ -190,7 +190,7 @@ Public Class Mailingy
                 Dim zoznamMailov As tMailZoznam
                 '--- pridanie do zoznamu mailingov priamo cez datasource, nakolko existuje prepojenie na platny objekt v databaze ---
                 zoznamMailov = New tMailZoznam(lAdresa.Uow) With {
-                    .Stav = EnumStavMailingu.Neodoslany,
+                    .Stav = EnumStavMailingu.Pripravené,
                     .MailKontakt = lAdresa
                 }
                 zoznamMailov.WriteLog = False

@@ -56,28 +56,28 @@ Public Class RALRAREXExportReportSpravcuHTML
         _HtmlLocal = New StringBuilder()
 
         If Me.ADE.Nastavenia.Global.SchvalovanieLinkHtml.IsEmpty Then
-            pChyba = My.Resources.Pro_RALRAREXExportReportSpravcuHTML_NieJeNastavenaWebovaAdresaPreOnlineSchvalovanie
+            pChyba = Global.ObneDor.EcoSun.Win.My.Resources.Pro_RALRAREXExportReportSpravcuHTML_NieJeNastavenaWebovaAdresaPreOnlineSchvalovanie
             Return False
         End If
         If Me.ADE.Nastavenia.Global.SchvalovanieCestaIIS.IsEmpty Then
-            pChyba = My.Resources.Pro_RALRAREXExportReportSpravcuHTML_NieJeNastavenyAdresarPreExportDoIIS
+            pChyba = Global.ObneDor.EcoSun.Win.My.Resources.Pro_RALRAREXExportReportSpravcuHTML_NieJeNastavenyAdresarPreExportDoIIS
             Return False
         End If
         ' The folder name is the per-export Guid. This keeps reports from overwriting each other
         ' and matches the ID used in the online URLs.
         _Root = New DirectoryInfo(Path.Combine(Me.ADE.Nastavenia.Global.SchvalovanieCestaIIS, Me.ID.ToString))
         If Not Subory.AdresarKontrolaVytvor(Me.Root.FullName, True) Then
-            pChyba = String.Format(My.Resources.Pro_RALRAREXExportReportSpravcuHTML_NieJeMozneVytvoritAdresarPreExport0Adresar1, vbNewLine, Me.Root.FullName)
+            pChyba = String.Format(Global.ObneDor.EcoSun.Win.My.Resources.Pro_RALRAREXExportReportSpravcuHTML_NieJeMozneVytvoritAdresarPreExport0Adresar1, vbNewLine, Me.Root.FullName)
             Return False
         End If
         _Prilohy = New DirectoryInfo(Path.Combine(Me.Root.FullName, "attachments"))
         If Not Subory.AdresarKontrolaVytvor(Me.Prilohy.FullName, True) Then
-            pChyba = String.Format(My.Resources.Pro_RALRAREXExportReportSpravcuHTML_NieJeMozneVytvoritAdresarPrilohPreExport0Adresar, vbNewLine, Me.Prilohy.FullName)
+            pChyba = String.Format(Global.ObneDor.EcoSun.Win.My.Resources.Pro_RALRAREXExportReportSpravcuHTML_NieJeMozneVytvoritAdresarPrilohPreExport0Adresar, vbNewLine, Me.Prilohy.FullName)
             Return False
         End If
         _Obrazky = New DirectoryInfo(Path.Combine(Me.Root.FullName, "images"))
         If Not Subory.AdresarKontrolaVytvor(Me.Obrazky.FullName, True) Then
-            pChyba = String.Format(My.Resources.Pro_RALRAREXExportReportSpravcuHTML_NieJeMozneVytvoritAdresarObrazkovPreExport0Adresar, vbNewLine, Me.Obrazky.FullName)
+            pChyba = String.Format(Global.ObneDor.EcoSun.Win.My.Resources.Pro_RALRAREXExportReportSpravcuHTML_NieJeMozneVytvoritAdresarObrazkovPreExport0Adresar, vbNewLine, Me.Obrazky.FullName)
             Return False
         End If
         _SuborInternet = New FileInfo(Path.Combine(Me.Root.FullName, "body_inet.html"))
@@ -147,16 +147,16 @@ Public Class RALRAREXExportReportSpravcuHTML
                 End If
             Next
             If zPrilohyObrazky.Count > 0 Then
-                Me.HtmlInternet.AppendLine(Me.VratNadpisHTML($"{My.Resources.Pro_HeaderObrazky}:", 5))
-                Me.HtmlLocal.AppendLine(Me.VratNadpisHTML($"{My.Resources.Pro_HeaderObrazky}:", 5))
+                Me.HtmlInternet.AppendLine(Me.VratNadpisHTML($"{Global.ObneDor.EcoSun.Win.My.Resources.Pro_HeaderObrazky}:", 5))
+                Me.HtmlLocal.AppendLine(Me.VratNadpisHTML($"{Global.ObneDor.EcoSun.Win.My.Resources.Pro_HeaderObrazky}:", 5))
                 For Each zPriloha In zPrilohyObrazky
                     Me.HtmlInternet.AppendLine(Me.VratObrazokHTML(zPriloha.NazovSuboruUniquePreURL, zPriloha.NazovSuboru, eTypHtml.Internet))
                     Me.HtmlLocal.AppendLine(Me.VratObrazokHTML(zPriloha.NazovSuboruUniquePreURL, zPriloha.NazovSuboru, eTypHtml.Lokalne))
                 Next
             End If
             If zPrilohy.Count > 0 Then
-                Me.HtmlInternet.AppendLine(Me.VratNadpisHTML($"{My.Resources.Pro_HeaderPrilohy}:", 5))
-                Me.HtmlLocal.AppendLine(Me.VratNadpisHTML($"{My.Resources.Pro_HeaderPrilohy}:", 5))
+                Me.HtmlInternet.AppendLine(Me.VratNadpisHTML($"{Global.ObneDor.EcoSun.Win.My.Resources.Pro_HeaderPrilohy}:", 5))
+                Me.HtmlLocal.AppendLine(Me.VratNadpisHTML($"{Global.ObneDor.EcoSun.Win.My.Resources.Pro_HeaderPrilohy}:", 5))
                 For Each zPriloha In zPrilohy
                     Me.HtmlInternet.AppendLine(Me.VratPrilohaHTML(zPriloha.NazovSuboruUniquePreURL, zPriloha.NazovSuboru, eTypHtml.Internet))
                     Me.HtmlLocal.AppendLine(Me.VratPrilohaHTML(zPriloha.NazovSuboruUniquePreURL, zPriloha.NazovSuboru, eTypHtml.Lokalne))
@@ -179,7 +179,7 @@ Public Class RALRAREXExportReportSpravcuHTML
         ' Cancelling returns False with a message, but the written folder and pages are left on
         ' disk.
         If zDFMle.ShowDialog() <> DialogResult.OK Then
-            pChyba = My.Resources.Pro_RALRAREXExportReportSpravcuHTML_OdoslanieEmailuBoloZrusene
+            pChyba = Global.ObneDor.EcoSun.Win.My.Resources.Pro_RALRAREXExportReportSpravcuHTML_OdoslanieEmailuBoloZrusene
             Return False
         End If
         Return True
@@ -191,7 +191,7 @@ Public Class RALRAREXExportReportSpravcuHTML
         ' the two always match. Passing False for append overwrites any existing file.
         Dim zSuborInfo As New FileInfo(Path.Combine(pAdresar.FullName, pPriloha.NazovSuboruUniquePreURL))
         Try
-            My.Computer.FileSystem.WriteAllBytes(zSuborInfo.FullName, pPriloha.Data, False)
+            Global.ObneDor.EcoSun.Win.My.Computer.FileSystem.WriteAllBytes(zSuborInfo.FullName, pPriloha.Data, False)
         Catch ex As Exception
             pChyba = ex.Message
             Return False

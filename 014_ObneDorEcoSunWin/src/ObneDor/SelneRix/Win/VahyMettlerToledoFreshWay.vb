@@ -18,7 +18,7 @@ Public Class VahyMettlerToledoFreshWay
   Private AdresarRoot As DirectoryInfo
   Private AdresarExport As DirectoryInfo
 
-  Sub New(ByVal pADE As Data.AplikaciaDataSelnerix)
+  Sub New(ByVal pADE As AplikaciaDataSelnerix)
     MyBase.New(pADE, Nothing)
   End Sub
 
@@ -85,7 +85,7 @@ Public Class VahyMettlerToledoFreshWay
     Dim cenaKarta As New CenyNaKarte(False) With {
       .ZaDatum = Now.Date,
       .CenovaHladina = ADE.Nastavenia.Pocitac.MettlerToledoCena,
-      .CenaVypocet = eDphVypocet.PokladnicneZaokruhlenie,
+      .CenaVypocet = eDphVypocet.Zhora,
       .SkladNeviazany = sklad.Neviazany
     }
     Uow.PomocnyObjekt = cenaKarta
@@ -220,7 +220,7 @@ Public Class VahyMettlerToledoFreshWay
 
     ' Uloz xml vstup:
     Try
-      My.Computer.FileSystem.WriteAllText(subVaha.FullName, pXML, False, System.Text.Encoding.Unicode)
+      Global.ObneDor.EcoSun.Win.My.Computer.FileSystem.WriteAllText(subVaha.FullName, pXML, False, System.Text.Encoding.Unicode)
     Catch ex As Exception
       chyba = ex.Message
     End Try
@@ -322,7 +322,7 @@ Public Class VahyMettlerToledoFreshWay
 
     ' Angle brackets are escaped so the text can sit inside an element; CR and LF are trimmed from
     ' both ends.
-    Return vystup.ToString.Replace("<", "&lt;").Replace(">", "&gt;").Trim(CRLF)
+    Return vystup.ToString.Replace("<", "&lt;").Replace(">", "&gt;").Trim(vbCrLf.ToCharArray)
   End Function
 
   Public Shared Function VratJeZapnuty(pADE As AplikaciaDataSelnerix) As Boolean
