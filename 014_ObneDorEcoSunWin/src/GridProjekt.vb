@@ -109,11 +109,11 @@ Public Class GridProjekt
                 ' The three client grids share the same parent grid. They differ only in the bound
                 ' property, the edit form and the display type.
                 ContainerSubjektovSpisu1.UPanelGridKlienti.InitAsChildPanel(UPanelGridProjekt, "TypOrganizacie1", GetType(EditSuvisiacaOrganizacia3), AplikaciaWin, False, False)
-                ContainerSubjektovSpisu1.UPanelGridKlienti.TypZobrazenia = uPanelGridSuvisiacaOrg.eTypZobrazenia.ZobrazitKlienta
+                ContainerSubjektovSpisu1.UPanelGridKlienti.TypZobrazenia = tSuvisiacaOrganizacia.eTypSuvisiacejOrganizacie.Klient
                 ContainerSubjektovSpisu1.UPanelGridProtistrana.InitAsChildPanel(UPanelGridProjekt, "TypOrganizacie2", GetType(EditSuvisiacaOrganizacia3), AplikaciaWin, False, False)
-                ContainerSubjektovSpisu1.UPanelGridProtistrana.TypZobrazenia = uPanelGridSuvisiacaOrg.eTypZobrazenia.ZobrazitProtistranu
+                ContainerSubjektovSpisu1.UPanelGridProtistrana.TypZobrazenia = tSuvisiacaOrganizacia.eTypSuvisiacejOrganizacie.Protistrana
                 ContainerSubjektovSpisu1.UPanelGridOstatne.InitAsChildPanel(UPanelGridProjekt, "TypOrganizacie3", GetType(EditSuvisiacaOrganizaciaOstatne), AplikaciaWin, False, False)
-                ContainerSubjektovSpisu1.UPanelGridOstatne.TypZobrazenia = uPanelGridSuvisiacaOrg.eTypZobrazenia.ZobrazitOstatne
+                ContainerSubjektovSpisu1.UPanelGridOstatne.TypZobrazenia = tSuvisiacaOrganizacia.eTypSuvisiacejOrganizacie.Ostatné
                 LayoutControlGroupSuvisiacaPosta.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                 UPanelGridPosta1.InitAsChildPanel(UPanelGridProjekt, "SuvisiacaPosta", GetType(EditPosta), AplikaciaWin, False, False)
 
