@@ -258,6 +258,13 @@ Public Class tSuvisiacaOrganizacia
       ' Named by 014's uPanelGridProjekt.3 (r5d).
       <DescriptionEN("Project")>
       Projekt = 10
+      ' r5e: the further roles uPanelOrganizaciaTree shows
+      <DescriptionEN("Contractor")>
+      Zhotovitel = 4
+      <DescriptionEN("Orderer")>
+      Objednavatel = 5
+      <DescriptionEN("Insurer")>
+      Poistovna = 6
    End Enum
 #End Region
 

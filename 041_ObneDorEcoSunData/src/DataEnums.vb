@@ -548,6 +548,8 @@ Public Enum eBiPrehladTyp 'BI_PrehladyHlavicka POLE TypPrehladu, 000160
     <Description("OASJFVpVp"), OrderByValue(1514)> OASJFVpVp = 1514
     <Description("OASJFVpPv"), OrderByValue(1515)> OASJFVpPv = 1515
     <Description("PlanYerazdrCrHpCzk"), OrderByValue(1516)> PlanYerazdrCrHpCzk = 1516
+    ' r5e: an unset type (0); uPanelGridBIZdruzene offers every overview but that
+    <Description("Nedefinovaný"), DescriptionEN("Undefined"), OrderByValue(0)> Nedefinovane = 0
 End Enum
 
 Public Enum eCalririoLabelFormat 'sdsCalririoLabels su dve tlače rôznej veľkosti

@@ -24,6 +24,7 @@ Public Enum eJUPV
     Neurčené = 0
     Príjem = 1
     Výdaj = 2
+    Oboje = 3 ' r5e: both directions (EditPenaznyDennikBase movement lookups)
 End Enum
 ''' <summary> 1. časť agendy účtovníctva - jednoduché účtovníctvo Pokladňa, Banka, Priebežná položka Ostatné (vrátane miezd), Sociálny fond </summary>
 Public Enum eJUagenda
@@ -35,6 +36,10 @@ Public Enum eJUagenda
     ' Agendas 014's EditPenaznyDennik (both halves) names (r5d).
     <Description("BS")> BS = 20
     <Description("Dilidilektor")> Dilidilektor = 21
+    ' r5e: agendas VyberJuAgendaHelper/EditSaldoUhrada name
+    <Description("Dane - DPH")> DaneODPH = 6
+    <Description("Faktúry prijaté")> FakturyPrijate = 7
+    <Description("Peňažný denník")> PenaznyDennik = 8
 End Enum
 ''' <summary> 2. časť agendy účtovníctva - jednoduché účtovníctvo Pokladne, Banky, Priebežnej položky, Ostatné (vrátane miezd), Sociálny fond - účtovné pohyby </summary>
 Public Enum eJUpohyb
@@ -144,6 +149,9 @@ Public Enum eFormaUhrady
     <Description("Online zaplatené")> OnlineZaplatene = 90
     <Description("Online prevod na účet")> OnlinePrevodNaUcet = 91
     Iná = 99
+    ' r5e: EditSaldoUhrada: payments read from a GPC bank statement, and an unset form
+    <Description("GPC")> GPC = 100
+    <Description("Nedefinovaná")> Nedefinovane = 101
 End Enum
 Public Enum eFormaUhradyOrg
     ''' <summary>
@@ -546,6 +554,8 @@ Public Enum eDphPV
     Vydaj = 202
     Neurcene = 203
     Ziadne = 204
+    ' r5e: neither side; 0 is what EditPenaznyDennikBase's pv holds when no case sets it
+    <Description("Neurčené")> neurcene = 0
 End Enum
 
 Public Enum eDphPlatca

@@ -308,6 +308,9 @@ Public Enum eTypDealZakaz
     Partner = 0
     <ObneDor.Fw.Data.DescriptionEn("Customer")>
     Zákazník = 1
+    ' r5e: the suppliers tab of upanelDealer (the organisation is the partner's customer)
+    <ObneDor.Fw.Data.DescriptionEn("Suppliers")>
+    Dodavatelia = 2
 End Enum
 
 Public Enum eTypFilterDatum
@@ -390,6 +393,11 @@ Public Enum eTypUctu
     Podsúvahový
     <System.ComponentModel.Description("Z")>
     Začiatočný
+    ' r5e: the debit-side and credit-side accounts ZapisSaldoHelper tests
+    <System.ComponentModel.Description("MD")>
+    ucetMa = 9
+    <System.ComponentModel.Description("D")>
+    ucetDal = 10
 End Enum
 
 Public Enum eUctZavNapocet
@@ -433,6 +441,15 @@ Public Enum eTypNorritec
     VydanaVystavena = 4
     <System.ComponentModel.Description("Prijatá vystavená")>
     PrijataVystavena = -4
+    ' r5e: members EditSaldoUhrada/ZapisSaldoHelper name; overpayments keep the sign convention.
+    <System.ComponentModel.Description("Shop")>
+    SHOP = 3
+    <System.ComponentModel.Description("Preplatok pohľadávky")>
+    PohladavkaPretok = 4
+    <System.ComponentModel.Description("Preplatok záväzku")>
+    ZavazokPretok = -4
+    <System.ComponentModel.Description("Predpis")>
+    Predpis = 5
 End Enum
 
 Public Enum eTypUctZavJednotka
@@ -673,6 +690,11 @@ Public Enum eTypPripadu
     ' Added for 014 (GridPripad's project panel shows the case's activities); 9, as r5f adds Varianta = 8.
     <System.ComponentModel.Description("Aktivita")> <ObneDor.Fw.Data.DescriptionEn("Activity")>
     Aktivita = 9
+    ' r5e: risk cases (EditPripadProjekt) and cases made from mailed tickets (TicketModule); not offered in pickers.
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Riziko")> <ObneDor.Fw.Data.DescriptionEn("Risk")>
+    Risk = 8
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Tiket")> <ObneDor.Fw.Data.DescriptionEn("Ticket")>
+    Ticket = 9
 End Enum
 
 
@@ -729,6 +751,9 @@ Public Enum eTypPristupuZodpovedny
     ' Named by 014's EditUlohaN.6 (r5d): the case is hidden from the responsible person.
     <ObneDor.Fw.Data.DescriptionEn("Invisible")>
     Neviditelny = 20
+    ' r5e: the final requester (EditPripadProjekt locks the controls for it)
+    <ObneDor.Fw.Data.DescriptionEn("Final requester")>
+    ZadavatelFinalny = 4
 End Enum
 
 Public Enum eSuvisiaceKartyDoklady
@@ -779,6 +804,8 @@ Public Enum eTypKontacie
     KorekciaDPH
     KratenieDPH
     KoeficientDPH
+    ' r5e: manual rows of EditManualnaKontaciaFA
+    Manualne = 6
 End Enum
 
 Public Enum eTypDZ

@@ -11,6 +11,7 @@ Public Enum eJUprijmyVydavky
     <Description("Príjmy zvyšujúce základ dane")> PrijmyZvysujuceZakladDane = 4
     <Description("Priebežná položka")> PriebeznaPolozka = 5
     <Description("Sociálny fond nevykazovaný")> SocialnyFondNevykazovany = 6
+    <Description("Príjmy aj výdavky")> Oboje = 7 ' r5e: EditPenaznyDennikBase
 End Enum
 
 ''' <summary>
@@ -32,6 +33,9 @@ Public Enum eJuUplatnenieDPH
     <Description("Uplatniť")> Uplatniť = 0
     <Description("Neuplatnená v PD")> Neuplatnená_v_PD = 1
     <Description("Nie je DPH")> NieJeDPH = 2
+    ' r5e: EditPenaznyDennikBase/EditSaldoUhrada
+    <Description("DPH neplatca")> DPHneplatca = 3
+    <Description("Uplatniť v budúcom období")> UDPH_Buduce_Obdobie = 4
 End Enum
 
 Public Enum eJuPoradieRozuctovaniaUhrad
@@ -44,4 +48,5 @@ Public Enum eJuVypocetRozuctovaniaUhrad
     <Description("Výpočet s evidenciou preplatku")> Novy = 1
     ' Named by 014's uPanelGridSaldo.5 (r5d).
     <Description("Výpočet ku koncu dňa")> EndOfDay = 2
+    <Description("Vlastný výpočet")> Vlastny = 2 ' r5e: EditPenaznyDennikBase
 End Enum

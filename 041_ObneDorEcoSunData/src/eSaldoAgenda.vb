@@ -43,4 +43,15 @@ Public Enum eSaldoAgenda
     SocPoist = 10
     <Description("Osoat")>
     Osoat = -10
+    ' r5e: agendas EditSaldoPredpis/EditSaldoUhrada/ZapisSaldoHelper name; same sign convention.
+    <Description("Pohľadávky")>
+    Pohladavky = 7
+    <Description("Záväzky")>
+    Zavazky = -7
+    <Description("Odberatelia")>
+    Odberatelia = 8
+    <Description("Dodávatelia")>
+    Dodavatelia = -8
+    <Description("Daňové radenie")>
+    DanoveRadenie = 9
 End Enum

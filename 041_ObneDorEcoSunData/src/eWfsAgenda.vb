@@ -45,4 +45,11 @@ Public Enum eWfsAgenda
     BugTest = 1001
     Test = 1002
     ZazamnanieOSebe = 1003
+    ' r5e: the agendas EditWfsSablonyMailov names
+    <Description("Nevybraté")>
+    <DescriptionEN("Not selected")> Nevybrate = 1000
+    <Description("Bonus")>
+    <DescriptionEN("Bonus")> BonusGrid = 1001
+    <Description("Tabuľa")>
+    <DescriptionEN("Board")> TabulaTyp = 1002
 End Enum
