@@ -554,8 +554,6 @@ Public Enum eDphPV
     Vydaj = 202
     Neurcene = 203
     Ziadne = 204
-    ' r5e: neither side; 0 is what EditPenaznyDennikBase's pv holds when no case sets it
-    <Description("Neurčené")> neurcene = 0
 End Enum
 
 Public Enum eDphPlatca
