@@ -443,11 +443,11 @@ Public Enum eTypNorritec
     PrijataVystavena = -4
     ' r5e: members EditSaldoUhrada/ZapisSaldoHelper name; overpayments keep the sign convention.
     <System.ComponentModel.Description("Shop")>
-    SHOP = 3
+    SHOP = 6
     <System.ComponentModel.Description("Preplatok pohľadávky")>
-    PohladavkaPretok = 4
+    PohladavkaPretok = 7
     <System.ComponentModel.Description("Preplatok záväzku")>
-    ZavazokPretok = -4
+    ZavazokPretok = -7
     <System.ComponentModel.Description("Predpis")>
     Predpis = 5
 End Enum
@@ -692,9 +692,9 @@ Public Enum eTypPripadu
     Aktivita = 9
     ' r5e: risk cases (EditPripadProjekt) and cases made from mailed tickets (TicketModule); not offered in pickers.
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Riziko")> <ObneDor.Fw.Data.DescriptionEn("Risk")>
-    Risk = 8
+    Risk = 60
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Tiket")> <ObneDor.Fw.Data.DescriptionEn("Ticket")>
-    Ticket = 9
+    Ticket = 61
 End Enum
 
 

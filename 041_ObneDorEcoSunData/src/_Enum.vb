@@ -146,7 +146,7 @@ Public Enum ePoklPohyb
 	' Names another version of the program uses (014 r5f callers).
 	Neurcene = 10
 	PrijemVydaj = 11
-	<ObneDor.Fw.Data.OrderByValue(3)> Prevod = 10 ' r5e: a transfer (EditPenaznyDennikBase)
+	<ObneDor.Fw.Data.OrderByValue(3)> Prevod = 12 ' r5e: a transfer (EditPenaznyDennikBase)
 End Enum
 #End Region
 

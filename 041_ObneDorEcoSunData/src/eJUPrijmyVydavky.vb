@@ -48,5 +48,5 @@ Public Enum eJuVypocetRozuctovaniaUhrad
     <Description("Výpočet s evidenciou preplatku")> Novy = 1
     ' Named by 014's uPanelGridSaldo.5 (r5d).
     <Description("Výpočet ku koncu dňa")> EndOfDay = 2
-    <Description("Vlastný výpočet")> Vlastny = 2 ' r5e: EditPenaznyDennikBase
+    <Description("Vlastný výpočet")> Vlastny = 3 ' r5e: EditPenaznyDennikBase
 End Enum

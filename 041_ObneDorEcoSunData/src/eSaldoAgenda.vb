@@ -45,13 +45,13 @@ Public Enum eSaldoAgenda
     Osoat = -10
     ' r5e: agendas EditSaldoPredpis/EditSaldoUhrada/ZapisSaldoHelper name; same sign convention.
     <Description("Pohľadávky")>
-    Pohladavky = 7
+    Pohladavky = 11
     <Description("Záväzky")>
-    Zavazky = -7
+    Zavazky = -11
     <Description("Odberatelia")>
-    Odberatelia = 8
+    Odberatelia = 12
     <Description("Dodávatelia")>
-    Dodavatelia = -8
+    Dodavatelia = -12
     <Description("Daňové radenie")>
-    DanoveRadenie = 9
+    DanoveRadenie = 13
 End Enum

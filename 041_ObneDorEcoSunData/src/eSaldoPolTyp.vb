@@ -8,7 +8,7 @@ Public Enum eSaldoPolTyp
     ' Names another version of the program uses (014 r5f callers).
     ZapisZoNorritec = 3
     ' r5e: when a pre-posting writes to the ledger (ZapisDoNorritec): always, never, offset
-    Vzdy = 3
+    Vzdy = 6
     Nikdy = 4
     Zapocitat = 5
 End Enum

@@ -47,9 +47,9 @@ Public Enum eWfsAgenda
     ZazamnanieOSebe = 1003
     ' r5e: the agendas EditWfsSablonyMailov names
     <Description("Nevybraté")>
-    <DescriptionEN("Not selected")> Nevybrate = 1000
+    <DescriptionEN("Not selected")> Nevybrate = 1020
     <Description("Bonus")>
-    <DescriptionEN("Bonus")> BonusGrid = 1001
+    <DescriptionEN("Bonus")> BonusGrid = 1021
     <Description("Tabuľa")>
-    <DescriptionEN("Board")> TabulaTyp = 1002
+    <DescriptionEN("Board")> TabulaTyp = 1022
 End Enum
