@@ -148,7 +148,7 @@ Public Module DpdServiceExtensions
                 Dim oDokladOPF = objednavka.Objednavka?.ZdrojDokladOpf
                 If Not oDokladOPF Is Nothing Then
                     oDokladOPF.AplikacnaLogikaVypnuta = True
-                    oDokladOPF.StavOBJ = tDokladOPF.eStavObjednavky.Vybavene
+                    oDokladOPF.StavOBJ = tDokladOPF.eStavObjednavky.Vybavena
                     oDokladOPF.KlonujDoRoku(False, objednavka.Objednavka.ZdrojRok)
                     bolaZmena = True
                 End If

@@ -1,6 +1,6 @@
 // Stands in for the WinSCP .NET assembly (namespace WinSCP): a session to an FTP server that puts,
 // gets, lists, moves and removes files. FTP (plain or passive/active) is handed on to FluentFTP; SFTP
-// needs the WinSCP program, which is not here, so Open says so.
+// is handed on to SSH.NET (Sftp.cs: open, list, read a file into a stream).
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -16,7 +16,7 @@ namespace WinSCP
     public enum TransferMode { Binary, Ascii, Automatic }
     public enum OverwriteMode { Overwrite, Resume, Append }
 
-    public sealed class SessionOptions
+    public sealed partial class SessionOptions
     {
         public Protocol Protocol { get; set; } = Protocol.Sftp;
         public string HostName { get; set; }
@@ -71,14 +71,15 @@ namespace WinSCP
         public int CPS { get; internal set; }
     }
 
-    public sealed class Session : IDisposable
+    public sealed partial class Session : IDisposable
     {
         FtpClient client;
-        public bool Opened => client != null && client.IsConnected;
+        public bool Opened => (client != null && client.IsConnected) || (sftp != null && sftp.IsConnected);
         public event EventHandler<FileTransferProgressEventArgs> FileTransferProgress;
 
         public void Open(SessionOptions options)
         {
+            if (options.Protocol == Protocol.Sftp) { OpenSftp(options); return; }
             if (options.Protocol != Protocol.Ftp)
                 throw new SessionException("Only FTP is available here: " + options.Protocol + " needs the WinSCP program, which is not installed.");
             var c = new FtpClient(options.HostName, options.UserName ?? "anonymous", options.Password ?? "", options.PortNumber == 0 ? 21 : options.PortNumber);
@@ -94,7 +95,7 @@ namespace WinSCP
             client = c;
         }
 
-        FtpClient C => client ?? throw new InvalidOperationException("Session is not opened");
+        FtpClient C => client ?? (sftp != null ? throw new SessionException("Over SFTP this stand-in lists, reads and checks files only.") : throw new InvalidOperationException("Session is not opened"));
 
         static bool IsMask(string p) => p.IndexOfAny(new[] { '*', '?' }) >= 0;
         static Regex MaskRegex(string mask) => new Regex("^" + Regex.Escape(mask).Replace("\\*", ".*").Replace("\\?", ".") + "$", RegexOptions.IgnoreCase);
@@ -155,6 +156,7 @@ namespace WinSCP
 
         public RemoteDirectoryInfo ListDirectory(string path)
         {
+            if (sftp != null) return ListSftp(path);
             var info = new RemoteDirectoryInfo();
             foreach (var i in C.GetListing(path))
                 info.Files.Add(new RemoteFileInfo { Name = i.Name, FullName = i.FullName, IsDirectory = i.Type == FtpObjectType.Directory, LastWriteTime = i.Modified, Length = i.Size });
@@ -179,8 +181,8 @@ namespace WinSCP
 
         public void MoveFile(string sourcePath, string targetPath) => C.Rename(sourcePath, targetPath);
         public void CreateDirectory(string path) => C.CreateDirectory(path);
-        public bool FileExists(string path) => C.FileExists(path) || C.DirectoryExists(path);
-        public void Close() { client?.Disconnect(); client?.Dispose(); client = null; }
+        public bool FileExists(string path) => sftp != null ? sftp.Exists(path) : C.FileExists(path) || C.DirectoryExists(path);
+        public void Close() { client?.Disconnect(); client?.Dispose(); client = null; CloseSftp(); }
         public void Dispose() => Close();
     }
 }
