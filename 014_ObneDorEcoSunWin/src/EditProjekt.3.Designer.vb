@@ -34,7 +34,7 @@ Partial Class EditProjekt
     Friend WithEvents LayoutControlItem62 As Fw.Win.bLayoutControlItem
     Friend WithEvents BCheckEditBarter As Fw.Win.bCheckEdit
     Friend WithEvents LayoutControlItem64 As Fw.Win.bLayoutControlItem
-    Friend WithEvents BCheckEditMatuska As Fw.Win.bCheckEdit
+    Friend WithEvents BCheckEditCynobex As Fw.Win.bCheckEdit
     Friend WithEvents LayoutControlItem65 As Fw.Win.bLayoutControlItem
     Friend WithEvents BCheckEditMedialnaPodpora As Fw.Win.bCheckEdit
     Friend WithEvents LayoutControlItem66 As Fw.Win.bLayoutControlItem
@@ -57,7 +57,7 @@ Partial Class EditProjekt
     Friend WithEvents LayoutControlItem75 As Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlItem74 As Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlGroup5 As Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridPraca As ObneDor.EcoSun.Win.uPanelGridPraca
+    Friend WithEvents UPanelGridPraca As uPanelGridPraca
     Friend WithEvents LayoutControlItem76 As Fw.Win.bLayoutControlItem
     Friend WithEvents BEnumGridLookUpEditCinnostGrafika As Fw.Win.bImageComboBoxEdit
     Friend WithEvents LayoutControlItem78 As Fw.Win.bLayoutControlItem

@@ -117,7 +117,7 @@ Partial Public Class tPripad
     <DXDisplayName(GetType(tPripad), "EcoSunDataRes", "NakladyCelkom", "Náklady celkom")>
     <GroupField("Výnosy a náklady")>
     <ShowInGrid(InGrid.Default)>
-    <PersistentAlias("Naklady + Naklady2 + Naklady3 + Naklady4 + NakladyMzdove + NakladyOstatne")>
+    <PersistentAlias("Naklady + Naklady2 + Naklady3 + Naklady4 + NakladyPrace + NakladyOstatne")>
     Public ReadOnly Property NakladyCelkom As Decimal
         Get
             Return CDec(EvaluateAlias(NameOf(NakladyCelkom)))
