@@ -29,7 +29,7 @@ Partial Public Class frmVyvojar
 
         tab = New XPQuery(Of tParagon)(uow)
         ' Only summary receipts that come from a settlement are checked.
-        col = (From bl In tab Where bl.TypHlavicky = eTypHlavicky.Suma And bl.Povod = ePovodParagonu.Uhrada Select bl).ToList
+        col = (From bl In tab Where bl.TypHlavicky = tParagon.eTypHlavicky.UhradaFaktury Select bl).ToList
 
         cn = col.Count
         pn = 0

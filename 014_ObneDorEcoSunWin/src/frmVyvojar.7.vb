@@ -147,8 +147,8 @@ Partial Public Class frmVyvojar
 
         ' Záznam s  Povodom 2 odbyl doklad z desiatkovej uzavierky.
         ' Záznam s   Typom hlavičky 1 je z doklad densej uzavierky.
-        If pParagon.Povod = tParagon.ePovod.ZDesiatky AndAlso
-           pParagon.TypHlavicky = tParagon.eTypHlavicky.Uzavierka AndAlso
+        If pParagon.Povod = tParagon.ePovod.Oasis AndAlso
+           pParagon.TypHlavicky = tParagon.eTypHlavicky.Normalna AndAlso
            pParagon.DokladUzavierky IsNot Nothing AndAlso
            pParagon.DokladUzavierky.JeDesiatka Then
 
@@ -156,7 +156,7 @@ Partial Public Class frmVyvojar
 
             If lD IsNot Nothing Then
                 ' Rows go in PoradieRiadku order so the new item numbers follow the source rows.
-                For Each lPolozkaFenreVel As tPolFS In CType(lD, tDokladFS).Polozky.OfType(Of tPolFS).OrderBy(Function(x) x.PoradieRiadku)
+                For Each lPolozkaFenreVel As tPolFS In CType(lD, tDokladFS).Polozky.OfType(Of tPolFS).OrderBy(Function(x) x.iPoradieRiadku)
                     ' Zero-total rows take no number, so numbering stays 1..n. Example: totals 5,
                     ' 0, 3 give items 1 and 2.
                     If DirectCast(lPolozkaFenreVel, tPol).SpoluDPH = 0 Then Continue For
@@ -177,12 +177,12 @@ Partial Public Class frmVyvojar
 
         ' The type is set in steps and each later match overrides it: returned packaging, sold
         ' packaging, discount, then free item last. A zero quantity counts as Vydaj.
-        lPolozkaPar.TypPolozky = If(pPolozkaFenrevel.Vydaj >= 0, tParagonPol.eTypPolozky.Vydaj, tParagonPol.eTypPolozky.Vrat)
+        lPolozkaPar.TypPolozky = If(pPolozkaFenrevel.Vydaj >= 0, tParagonPol.eTypPolozky.Normalna, tParagonPol.eTypPolozky.Vratenie)
         ' Without a name and without a stock card the name stays Nothing.
         lPolozkaPar.NazovPolozky = If(Not pPolozkaFenrevel.Nazov.IsEmpty, pPolozkaFenrevel.Nazov, pPolozkaFenrevel.SkladKarta?.Katalog.Nazov)
 
         If VratJePolozkaVratnyObal(pPolozkaFenrevel) Then
-            lPolozkaPar.TypPolozky = tParagonPol.eTypPolozky.VratObal
+            lPolozkaPar.TypPolozky = tParagonPol.eTypPolozky.VratnyObal
         End If
 
         ' Returned and sold packaging cannot both match, since one needs a negative Vydaj and the
@@ -191,14 +191,14 @@ Partial Public Class frmVyvojar
             lPolozkaPar.TypPolozky = tParagonPol.eTypPolozky.PredajObal
         End If
 
-        If pPolozkaFenrevel.CharakterPolozky = eCharakterPolozky.ZlavaTem Then
+        If pPolozkaFenrevel.CharakterPolozky = eCharakterPolozky.Zlava Then
             ' A discount with positive CenaDph becomes a rate discount; zero or negative becomes
             ' an amount discount.
-            lPolozkaPar.TypPolozky = If(pPolozkaFenrevel.CenaDph > 0, tParagonPol.eTypPolozky.ZlavaSadzba, tParagonPol.eTypPolozky.ZlavaSuma)
+            lPolozkaPar.TypPolozky = If(pPolozkaFenrevel.CenaDph > 0, tParagonPol.eTypPolozky.ZlavaIndividualna, tParagonPol.eTypPolozky.ZlavaIndividualna)
         End If
 
-        If pPolozkaFenrevel.TypZbernejPolozky = eTypZbernaPolozka.Volna Then
-            lPolozkaPar.TypPolozky = tParagonPol.eTypPolozky.Jednoduchy
+        If pPolozkaFenrevel.TypZbernejPolozky = eTypZbernaPolozka.SumarnaPolozka Then
+            lPolozkaPar.TypPolozky = tParagonPol.eTypPolozky.Normalna
             ' A free item replaces the name set above with its note, trimmed of CR, LF and spaces
             ' at both ends.
             lPolozkaPar.NazovPolozky = pPolozkaFenrevel.PoznamkaText.Trim(ControlChars.Cr, ControlChars.Lf, " "c)

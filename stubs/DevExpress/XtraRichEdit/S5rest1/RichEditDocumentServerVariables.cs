@@ -12,9 +12,9 @@ namespace DevExpress.XtraRichEdit
 {
     public partial class CalculateDocumentVariableEventArgs : EventArgs
     {
-        public CalculateDocumentVariableEventArgs(string variableName, string arguments) { VariableName = variableName; Arguments = arguments; }
+        public CalculateDocumentVariableEventArgs(string variableName, string arguments) { VariableName = variableName; Arguments = new API.Native.ArgumentCollection(arguments); }
         public string VariableName { get; }
-        public string Arguments { get; }
+        public API.Native.ArgumentCollection Arguments { get; }
         public object Value { get; set; }
         public bool Handled { get; set; }
         public bool KeepLastParagraph { get; set; }

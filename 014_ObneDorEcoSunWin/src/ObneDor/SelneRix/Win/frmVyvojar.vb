@@ -81,10 +81,10 @@ Partial Public Class frmVyvojar
         Dim Karta As tKarta = pUow.FindObject(Of tKarta)(CriteriaOperator.Parse(
             String.Format("({0}.{1} = ?) And ({2}.{3} = ?)", "Katalog", "Cislo", "Sklad", "Cislo"), "001", "00"))
         If Karta Is Nothing Then Return Nothing
-        Dim Blocek As tParagon = Fiscal.VratParagonNovy(pUow, tParagon.eTypHlavicky.Blocek, tParagon.ePovod.Novy) : Blocek.Stav = "U"c
+        Dim Blocek As tParagon = Fiscal.VratParagonNovy(pUow, tParagon.eTypHlavicky.Normalna, tParagon.ePovod.Shop) : Blocek.Stav = "U"c
         Blocek.EfoxID = "VYVOJAR"
         Blocek.CisloDokladu = 9999 : Blocek.CisloUzavierky = 9999
-        Dim Polozka As New tParagonPol(pUow) With {.Paragon = Blocek, .TypPolozky = tParagonPol.eTypPolozky.Tovar, .Poradie = 1}
+        Dim Polozka As New tParagonPol(pUow) With {.Paragon = Blocek, .TypPolozky = tParagonPol.eTypPolozky.Normalna, .Poradie = 1}
         Polozka.SkladKarta = Karta
         Polozka.CisloPolozky = Karta.Katalog.Cislo : Polozka.NazovPolozky = Karta.Katalog.Nazov
         ' Rnd returns a value in [0, 1), so the quantity lies in [0, 10) with two decimals. For
@@ -95,7 +95,7 @@ Partial Public Class frmVyvojar
         ' after them.
         Dim Platba As New tPlatba(pUow) With {.Poradie = 1, .Datum = Now, .Ciastka = Polozka.CenaCelkomDph}
         Platba.Ciastka5c = Matematicke.RoundNaPatCentov(Platba.Ciastka)
-        Platba.Platidlo = Fiscal.VratPlatidloHotovost(pUow) : Platba.DruhPlatby = tPlatba.eDruhPlatby.Tovar
+        Platba.Platidlo = Fiscal.VratPlatidloHotovost(pUow) : Platba.DruhPlatby = tPlatba.eDruhPlatby.Normalna
         Blocek.Platby.Add(Platba)
         Return Blocek
     End Function
