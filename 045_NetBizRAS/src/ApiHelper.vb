@@ -35,7 +35,7 @@ Public NotInheritable Class ApiHelper
     End Function
 
     Public Shared Function GetErrorResponse(Controller As ApiController, ex As Exception) As HttpResponseMessage
-        Return Controller.Request.CreateErrorResponse(HttpStatusCode.InternalServerError, ex.Message)
+        Return Controller.Request.CreateErrorResponse(HttpStatusCode.InternalServerError, ex.GetBaseException().Message)
     End Function
 
     ''' <summary> The media type of a document by its file name's extension. </summary>
