@@ -35,7 +35,7 @@ Public NotInheritable Class ApiHelper
     End Function
 
     Public Shared Function GetErrorResponse(Controller As ApiController, ex As Exception) As HttpResponseMessage
-        Return Controller.Request.CreateErrorResponse(HttpStatusCode.InternalServerError, ex.Message)
+        Return Controller.Request.CreateErrorResponse(HttpStatusCode.InternalServerError, ex.GetBaseException().Message)
     End Function
 
     ''' <summary> The answer for a helper's write: 200 with what was written, or 400 with the helper's error (code and message). </summary>
