@@ -25,8 +25,9 @@ Partial Public Module SpolFunES
         Dim ADE As AplikaciaDataEcosun = TryCast(panel.oAplikaciaData, AplikaciaDataEcosun)
         If ADE Is Nothing OrElse Not ADE.Nastavenia.GlobalOasis.VytvorenePdfPridatDoPrilohDokladu Then Exit Sub
 
-        Dim adresar As New DirectoryInfo(If(Directory.Exists(cestaPdf), cestaPdf, Path.GetDirectoryName(cestaPdf)))
-        If Not adresar.Exists Then Exit Sub
+        Dim cestaAdresara As String = If(Directory.Exists(cestaPdf), cestaPdf, Path.GetDirectoryName(cestaPdf))
+        If String.IsNullOrEmpty(cestaAdresara) OrElse Not Directory.Exists(cestaAdresara) Then Exit Sub
+        Dim adresar As New DirectoryInfo(cestaAdresara)
         Dim pdf As FileInfo = adresar.GetFiles("*.pdf").OrderByDescending(Function(f) f.LastWriteTime).FirstOrDefault()
         If pdf Is Nothing OrElse pdf.LastWriteTime < Now.AddMinutes(-1) Then Exit Sub
 
