@@ -15,6 +15,7 @@ Public Module PrilohyExtensions
     ''' Returns Nothing when Outlook cannot be opened. Otherwise it returns only the e-mails
     ''' actually added; ones rejected by the name-length check are skipped.
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension>
     Public Function AddOutlookItems(ByVal prilohy As XPCollectionSun, ByVal uow As UnitOfWorkSun,
                                     ByVal oAplikaciaData As AplikaciaData, parentObject As XPObjectObneDor) As IReadOnlyList(Of SavedOutlookFile)
         Dim outlookData As New OutlookDataProvider()

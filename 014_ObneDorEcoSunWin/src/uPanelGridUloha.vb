@@ -308,6 +308,21 @@ Public Class uPanelGridUloha
 
     End Sub
 
+    ''' <summary>
+    ''' Draws the preview row (PreviewFieldName, the task's full description) in the row's preview bounds, grey on
+    ''' a light and light grey on a dark background. Rows with no text keep the default drawing.
+    ''' </summary>
+    Private Sub gridView1_CustomDrawRowPreview(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowObjectCustomDrawEventArgs)
+        Dim lView As GridView = CType(sender, GridView)
+        If e.Graphics Is Nothing Then Exit Sub
+        Dim lText As String = Convert.ToString(lView.GetRowCellValue(e.RowHandle, lView.PreviewFieldName))
+        If String.IsNullOrEmpty(lText) Then Exit Sub
+        Using lStetec As New SolidBrush(If(TmavePozadie, Color.LightGray, Color.DimGray))
+            e.Graphics.DrawString(lText, If(e.Appearance.Font, Control.DefaultFont), lStetec, e.Bounds)
+        End Using
+        e.Handled = True
+    End Sub
+
     Private Sub GridView_CustomDrawFooterCell(ByVal sender As System.Object, ByVal e As FooterCellCustomDrawEventArgs)
 
     End Sub
@@ -756,7 +771,7 @@ Public Class uPanelGridUloha
             uPanelSortGrid.ZapniVlastneUtriedenie(GridView, True, "Poradie")
         End If
 
-        If Not SpravcaRozlozeni Is Nothing Then AddHandler SpravcaRozlozeni.ZmenilRozlozenie, AddressOf SetRowStyle
+        If Not SpravcaRozlozeni Is Nothing Then AddHandler SpravcaRozlozeni.ZmenilRozlozenieEvent, AddressOf SetRowStyle
     End Sub
     Public Overrides Sub posliEmailom()
         frmMDIEcoSunMain.posliEmailomObject(oAplikaciaWin, GridView)

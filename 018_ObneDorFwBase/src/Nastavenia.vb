@@ -37,6 +37,7 @@ Partial Public Class Nastavenia
 
     ''' <summary> Uloží nastavenia do súboru Subor (priečinok vytvorí). </summary>
     Public Overridable Sub Uloz()
+        RaiseEvent PredUloz(Me)
         Dim koren As New XElement(Me.GetType.Name)
         For Each p In Vlastnosti()
             Dim hodnota As Object = p.GetValue(Me, Nothing)
@@ -100,6 +101,7 @@ Partial Public Class Nastavenia
                 ChybaNacitaniaXML = True
             End Try
         Next
+        RaiseEvent PoNacitaj(Me)
     End Sub
 
 End Class

@@ -55,7 +55,7 @@ namespace Microsoft.Office.Interop.Outlook
         public Items Items { get; } = new Items();
     }
 
-    public class NameSpace
+    public partial class NameSpace
     {
         static readonly Dictionary<OlDefaultFolders, MAPIFolder> folders = new Dictionary<OlDefaultFolders, MAPIFolder>();
         public MAPIFolder GetDefaultFolder(OlDefaultFolders folder)
