@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class EditPokladnicnyDoklad
-    Inherits ObneDor.EcoSun.Win.EditPokladnicnyDokladBase
+    Inherits EditPokladnicnyDokladBase
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer

@@ -24,8 +24,8 @@ Partial Public Class EditUlohaN
         BindXpoTextEdit(BCalcEditVynosyPlan, tUloha.Fields.Pripad.Name & "." & tPripad.Fields.VynosyPlan.PropertyName)
 
 
-        BindXpoTextEdit(BTextEditH1, tUloha.Fields.Hodnota1.PropertyName).SuppressNullValue = True
-        BindXpoTextEdit(BTextEditH2, tUloha.Fields.Hodnota2.PropertyName).SuppressNullValue = True
+        BindXpoTextEdit(BTextEditH1, tUloha.Fields.Hodnota1.PropertyName)
+        BindXpoTextEdit(BTextEditH2, tUloha.Fields.Hodnota2.PropertyName)
 
         BindXpoTextEdit(BSpinEditSablona, NameOf(tUloha.SablonaPoradie))
 

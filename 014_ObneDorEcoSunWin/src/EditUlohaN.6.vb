@@ -19,7 +19,7 @@ Partial Public Class EditUlohaN
             Info.Oznam(MLString.ml_string(2259, "Správu môžete poslať až po uložení úlohy."))
             Exit Sub
         End If
-        uPanelParent = uPanelGridProjektUloha.ZobrazSpravy(pomDisableAddToSearch, New Point, uloha, AplikaciaWin, 0)
+        uPanelGridProjektUloha.ZobrazSpravy(pomDisableAddToSearch, New Point, uloha, AplikaciaWin, 0)
     End Sub
 
     Private Sub BLinkLabelNadUloha_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles BLinkLabelNadUloha.LinkClicked

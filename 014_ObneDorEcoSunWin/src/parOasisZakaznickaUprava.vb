@@ -634,7 +634,7 @@ Public Class parOasisZakaznickaUprava
             Dim categoryRowFibra As New DevExpress.XtraVerticalGrid.Rows.CategoryRow("Fibra - globálne nastavenia")
             categoryRowFibra.Properties.Caption = My.Resources.NastaveniaparOasisZakaznickaUpravaFibraGlobalneNastavenia
             ' --- Šablóny Mail --- 
-            Dim zoznamSablonMail = (From s In New XPQuery(Of tSablonaMail)(NastaveniaOasisGlobal.Uow) Where s.Agenda = AgendaVyhlasky.Mail Order By s.Nazov Select String.Format("{0} [{1}]", s.Nazov, DirectCast(s.Oid, Object))).ToList()
+            Dim zoznamSablonMail = (From s In New XPQuery(Of tSablonaMail)(NastaveniaOasisGlobal.Uow) Where s.Agenda = tSablonaMail.eAgenda.Zákazka Order By s.Nazov Select String.Format("{0} [{1}]", s.Nazov, DirectCast(s.Oid, Object))).ToList()
             Dim repositoryItemSablonaMail As New RepositoryItemComboBox
             repositoryItemSablonaMail.TextEditStyle = TextEditStyles.DisableTextEditor
             repositoryItemSablonaMail.Items.AddRange(zoznamSablonMail)
