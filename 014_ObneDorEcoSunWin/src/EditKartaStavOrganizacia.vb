@@ -57,26 +57,26 @@ Public Class EditKartaStavOrganizacia
             End If
         End If
 
-        Dim obalFilter As DevExpress.Data.Filtering.CriteriaOperator = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}.{1}=?", tKartaStavBase.PropNameKatalog, tKatalogKarty.PropNameCharakter), eCharakterKarty.OBAL)
+        Dim obalFilter As DevExpress.Data.Filtering.CriteriaOperator = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}.{1}=?", NameOf(tKarta.Katalog), NameOf(tKatalog.Charakter)), eCharakterKarty.OBAL)
         Dim obaly As New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tKartaObal), obalFilter, False)
         Dim obaly_cols() As String =
             {
-                String.Format("{0}.{1}", tKartaStavBase.PropNameSklad, tSklad.PropNameCislo),
-                String.Format("{0}.{1}", tKartaStavBase.PropNameKatalog, tKatalogKarty.PropNameCislo),
-                String.Format("{0}.{1}", tKartaStavBase.PropNameKatalog, tKatalogKarty.PropNameNazov)
+                String.Format("{0}.{1}", NameOf(tKarta.Sklad), NameOf(tSklad.Cislo)),
+                String.Format("{0}.{1}", NameOf(tKarta.Katalog), NameOf(tKatalog.Cislo)),
+                String.Format("{0}.{1}", NameOf(tKarta.Katalog), NameOf(tKatalog.Nazov))
             }
         BindSearchLookUpEdit(BSearchLookUpEditObal, "KatalogCisloNazov", obaly, "Karta!", obaly_cols, 0)
 
         ' Columns are matched by name suffix to set their captions.
         For Each cl As GridColumn In BSearchLookUpEditObal.Properties.View.Columns
-            If cl.Name.EndsWith(String.Format("{0}.{1}", tKartaStavBase.PropNameKatalog, tKatalogKarty.PropNameCislo)) Then
+            If cl.Name.EndsWith(String.Format("{0}.{1}", NameOf(tKarta.Katalog), NameOf(tKatalog.Cislo))) Then
                 cl.Caption = "Číslo"
-            ElseIf cl.Name.EndsWith(String.Format("{0}.{1}", tKartaStavBase.PropNameKatalog, tKatalogKarty.PropNameNazov)) Then
+            ElseIf cl.Name.EndsWith(String.Format("{0}.{1}", NameOf(tKarta.Katalog), NameOf(tKatalog.Nazov))) Then
                 cl.Caption = "Názov"
             End If
         Next
 
-        BindXpoTextEdit(BCalcEditPocStav, XpoEcoSunStav.PropNameStav00)
+        BindXpoTextEdit(BCalcEditPocStav, NameOf(XpoEcoSunStav.Stav00))
         BindXpoTextEdit(BCalcEditKorekcia, XpoEcoSunStav.PropNameKorekciaStavu)
         BindXpoTextEdit(BCalcEditKorekcia2, XpoEcoSunStav.PropNameKorekciaStavu2)
         BindXpoTextEdit(BCalcEditKorekcia3, XpoEcoSunStav.PropNameKorekciaStavu3)

@@ -421,5 +421,39 @@ Partial Public Class uPanelGridOrganizacia
 
     End Sub
 
+
+    ''' <summary>
+    ''' Runs for each card of the Slovensko.Digital batch before it is saved. "Všetky pri SK" gives
+    ''' the other addresses and the site addresses without a state the state of a Slovak billing
+    ''' address; both choices then fill the blank code SK of states that are Slovak by name.
+    ''' </summary>
+    Private Sub DoplnitStatNaAdresach(organizacia As tOrganizacia, volba As String)
+        Dim fakturacnyStat = organizacia.FakturacnaAdresa?.Stat
+        Dim slovenskaOrganizacia = fakturacnyStat IsNot Nothing AndAlso String.Equals(fakturacnyStat.Skratka2, "SK", StringComparison.OrdinalIgnoreCase)
+        Dim adresy = organizacia.Adresy.OfType(Of tAdresa)().
+                                Concat(organizacia.Prevadzky.OfType(Of tPrevadzka)().
+                                                     SelectMany(Function(prevadzka) prevadzka.Adresy.OfType(Of tAdresa)()))
+        For Each adresa In adresy.ToList()
+            If volba = "Všetky pri SK" AndAlso slovenskaOrganizacia AndAlso adresa.Stat Is Nothing Then
+                adresa.Stat = fakturacnyStat
+            End If
+            SlovenskoDigital.DoplnSkratkuSlovenskehoStatu(adresa.Stat)
+        Next
+    End Sub
+
+    ''' <summary>Shows the batch position; returns False once the cancel button was pressed, which stops the batch.</summary>
+    Private Function ZobrazitPriebehDavky(poradie As Integer, pocet As Integer) As Boolean
+        Return Not Fw.Win.AplikaciaWin.ProgressBarUpdate($"{poradie} / {pocet}", poradie)
+    End Function
+
+    ''' <summary>An Oid with its name, the item of the activity filter list.</summary>
+    Private Class dh(Of TOid, TNazov)
+        Public ReadOnly Property Oid As TOid
+        Public ReadOnly Property Nazov As TNazov
+        Public Sub New(oid As TOid, nazov As TNazov)
+            Me.Oid = oid
+            Me.Nazov = nazov
+        End Sub
+    End Class
 End Class
 End Namespace
