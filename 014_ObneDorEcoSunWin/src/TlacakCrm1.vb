@@ -677,10 +677,10 @@ Public Class TlacakCrm1
                 .Cislo = If(pol.SkladKarta Is Nothing, String.Empty, pol.SkladKarta.Cislo),
                 .Nazov = If(pol.SkladKarta Is Nothing, String.Empty, pol.SkladKarta.Nazov),
                 .Mnozstvo = pol.Mnozstvo,
-                .Poradie = pol.PoradieRiadku.ToInt,
+                .Poradie = pol.iPoradieRiadku.ToInt,
                 .sadzbaDPH = pol.DphSadzba.Percento.ToString,
                 .cenaBezDPH = pol.CenaBezDph,
-                .celkomBezDPH = pol.CelkomBezDph,
+                .celkomBezDPH = pol.SpoluBezDPH,
                 .MJ = If(pol.MJ Is Nothing, String.Empty, pol.MJ.Kod)}).ToList
 
             MainCollection.Add(lOfuTlacakPripadVE)
