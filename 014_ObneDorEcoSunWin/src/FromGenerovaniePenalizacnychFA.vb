@@ -43,12 +43,12 @@ Public Class FromGenerovaniePenalizacnychFA
         _dataObjectParamVypoctuPenale = New DataObjectParamVypoctuPenale()
         _dataObjectParamPenalFaktury = New DataObjectParamPenalFaktury()
 
-        _stlpecPenaleSumarNapocitanePenale = UPanelGridFaktury.GridView.PreverVyrobStlpec("NapocitanePenale")
-        _stlpecPenaleSumarDatumSplatnosti = UPanelGridFaktury.GridView.PreverVyrobStlpec("DatumSplatnosti")
-        _stlpecPenaleSumarDatum = UPanelGridFaktury.GridView.PreverVyrobStlpec("Datum")
-        _stlpecPenaleSumarVariabilnySymbol = UPanelGridFaktury.GridView.PreverVyrobStlpec("VarSymbol")
-        _stlpecPenaleSumarCisloDokladu = UPanelGridFaktury.GridView.PreverVyrobStlpec("CisloDokladu")
-        _stlpecPenaleSumarOrganizacia = UPanelGridFaktury.GridView.PreverVyrobStlpec($"{NameOf(tSaldo.Organizacia)}.{NameOf(tOrganizaciaBase.Nazov)}")
+        _stlpecPenaleSumarNapocitanePenale = CType(UPanelGridFaktury.GridView, bGridView).PreverVyrobStlpec("NapocitanePenale")
+        _stlpecPenaleSumarDatumSplatnosti = CType(UPanelGridFaktury.GridView, bGridView).PreverVyrobStlpec("DatumSplatnosti")
+        _stlpecPenaleSumarDatum = CType(UPanelGridFaktury.GridView, bGridView).PreverVyrobStlpec("Datum")
+        _stlpecPenaleSumarVariabilnySymbol = CType(UPanelGridFaktury.GridView, bGridView).PreverVyrobStlpec("VarSymbol")
+        _stlpecPenaleSumarCisloDokladu = CType(UPanelGridFaktury.GridView, bGridView).PreverVyrobStlpec("CisloDokladu")
+        _stlpecPenaleSumarOrganizacia = CType(UPanelGridFaktury.GridView, bGridView).PreverVyrobStlpec($"{NameOf(tSaldo.Organizacia)}.{NameOf(tOrganizaciaBase.Nazov)}")
 
         ' This is set before InitAsParent so that it is in effect while the panel initializes.
         UPanelGridFaktury.NechcemNacitavatPohlady = True
@@ -93,7 +93,7 @@ Public Class FromGenerovaniePenalizacnychFA
         SpolFun.BindXpoDateEdit(EditParametreFAVyhotovenie, NameOf(DataObjectParamPenalFaktury.DatumVyhotovenia), _dataObjectParamPenalFaktury, Date.Now, DataSourceUpdateMode.OnPropertyChanged)
 
         ' Invoice types are limited to those whose movement Tpoh is eTpoh.FaktVydane.
-        Dim ViewTypovFaktur As XpViewSun = DataSpolFun.GetView(Of tDokladTyp)(_uow, CriteriaOperator.Parse($"{NameOf(tDokladTyp.TypPohybu)}.{NameOf(tDokladTypBase.TypPohybu.Tpoh)} = ?", eTpoh.VE), Nothing)
+        Dim ViewTypovFaktur As XpViewSun = DataSpolFun.GetView(Of tDokladTyp)(_uow, CriteriaOperator.Parse($"{NameOf(tDokladTyp.TypPohybu)}.{NameOf(tTypPohybu.Tpoh)} = ?", eTpoh.VE), Nothing)
         SpolFun.BindXpoLookupView(EditParametreFATypFaktury, NameOf(tDokladTyp.Kod), ViewTypovFaktur, NameOf(DataObjectParamPenalFaktury.TypFaktury), New String() {NameOf(tDokladTyp.Kod), NameOf(tDokladTyp.Nazov)}, _dataObjectParamPenalFaktury, 0, -1, "EditValueObject")
 
         Dim ViewMien As XpViewSun = DataSpolFun.GetView(Of tMena)(_uow, Nothing, New SortingCollection(New SortProperty(NameOf(tMena.KodMeny), DevExpress.Xpo.DB.SortingDirection.Ascending)))
@@ -101,9 +101,9 @@ Public Class FromGenerovaniePenalizacnychFA
 
         Dim ViewNeskladovychPoloziek As XpViewSun
         ' Only cards whose catalog Charakter is Neskladova are offered.
-        ViewNeskladovychPoloziek = DataSpolFun.GetView(Of tKarta)(_uow, CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.Charakter)} = ?", eCharakterKarty.Neskladová), Nothing)
-        SpolFun.BindXpoLookupView(EditParametreFANeskladovaPolozka, String.Join(".", NameOf(tKarta.Katalog), NameOf(tKarta.Katalog.CisloNazov)), ViewNeskladovychPoloziek, NameOf(DataObjectParamPenalFaktury.NeskladovaPolozka),
-           New String() {(String.Join(".", NameOf(tKarta.Katalog), NameOf(tKarta.Katalog.CisloNazov))), (String.Join(".", NameOf(tKarta.Sklad), NameOf(tKarta.Sklad.CisloNazov)))},
+        ViewNeskladovychPoloziek = DataSpolFun.GetView(Of tKarta)(_uow, CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Charakter)} = ?", eCharakterKarty.Neskladová), Nothing)
+        SpolFun.BindXpoLookupView(EditParametreFANeskladovaPolozka, String.Join(".", NameOf(tKarta.Katalog), NameOf(tKatalog.CisloNazov)), ViewNeskladovychPoloziek, NameOf(DataObjectParamPenalFaktury.NeskladovaPolozka),
+           New String() {(String.Join(".", NameOf(tKarta.Katalog), NameOf(tKatalog.CisloNazov))), (String.Join(".", NameOf(tKarta.Sklad), NameOf(tSklad.CisloNazov)))},
             _dataObjectParamPenalFaktury, 0, -1, "EditValueObject")
 
     End Sub
@@ -290,7 +290,7 @@ Public Class FromGenerovaniePenalizacnychFA
 
         ' Only Predpis rows with a positive amount whose due date is strictly before the cut-off
         ' date are candidates.
-        For Each lSaldo In (From s In _uow.Query(Of tSaldo)() Where s.Typ = eSaldoTyp.Predpis AndAlso zoznamTuv.Contains(s.Organizacia) AndAlso s.Predpis > 0 AndAlso s.DatumSplatnosti < _dataObjectParamVypoctuPenale.DatumPoLehote)
+        For Each lSaldo In (From s In _uow.Query(Of tSaldo)() Where s.Typ = eTypNorritec.Predpis AndAlso zoznamTuv.Contains(s.Organizacia) AndAlso s.Predpis > 0 AndAlso s.DatumSplatnosti < _dataObjectParamVypoctuPenale.DatumPoLehote)
 
             ' Rows flagged NepocitatPenale and penalty saldo rows themselves are skipped, so no
             ' penalty is charged on a penalty.
@@ -345,7 +345,7 @@ Public Class FromGenerovaniePenalizacnychFA
 
         ' This replaces the current selection with every partner flagged GenerovatPenale, stored
         ' in the same comma-separated Oid format.
-        Dim lZoznamTuv As List(Of String) = (New XPCollection(Of tOrganizacia)(_uow, CriteriaOperator.Parse($"{NameOf(tOrganizacia.GenerovatPenale)} = ?", True))).Select(Function(c) c.Oid.ToString).ToList
+        Dim lZoznamTuv As List(Of String) = (New XPCollection(Of tOrganizacia)(_uow, CriteriaOperator.Parse("GenerovatPenale = ?", True))).Select(Function(c) c.Oid.ToString).ToList
 
         _dataObjectParamVypoctuPenale.VybraneOrganizacie = String.Join(",", lZoznamTuv)
 

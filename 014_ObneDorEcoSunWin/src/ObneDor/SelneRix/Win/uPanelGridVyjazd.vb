@@ -177,7 +177,7 @@ Partial Public Class uPanelGridVyjazd
             Info.Zakaz("Inicializácia exportu zlyhala" & vbCrLf & lLogickaChyba)
             Exit Sub
         End If
-        If lExport.Export(lFilter(False),
+        If lExport.Export(lFilter.Zoznam(False),
                           lFilter.Organizacia,
                           lFilter.DatumOd,
                           lFilter.DatumDo,
