@@ -494,4 +494,84 @@ Partial Public Class EditPrikaz
         If EditPrikazHlaHB IsNot Nothing Then EditPrikazHlaHB.PocitatZmenyPoShown = True
     End Sub
 
+    ''' <summary>
+    ''' Authorisation of an initiated payment by the user at the bank (strong customer authentication): when the bank's
+    ''' answer links an OAuth authorisation, its page opens in the browser (PKCE, scope PREMIUM_PIS bound to the
+    ''' authorisation id) and the user pastes the address the bank redirected to; Item1 the code, Item2 the verifier.
+    ''' Without such a link the payment needs no further step: Item3 holds the bank's link of the payment's status.
+    ''' </summary>
+    Private Function AutorizujPlatbu(Nastavenia As tNastaveniaPuGlobal, authorizationId As String, Logger As ObneDor.Fw.Data.IFileLogger, links As Dictionary(Of String, ApiTatrabanka.LinkInfo), hromadna As Boolean) As (String, String, String)
+        If links Is Nothing OrElse Not (links.ContainsKey("scaOAuth") OrElse links.ContainsKey("startAuthorisation")) Then
+            Dim lStav As ApiTatrabanka.LinkInfo = Nothing
+            If links IsNot Nothing AndAlso links.TryGetValue("status", lStav) Then Return (Nothing, Nothing, lStav.Href)
+            Return (Nothing, Nothing, Nothing)
+        End If
+        Dim lAdresa As String = ApiTatrabanka.DajAdresu(Nastavenia)
+        If lAdresa.Length = 0 Then
+            Logger?.ReportError("Adresa API Tatrabanky nie je nastavená.")
+            Return (Nothing, Nothing, Nothing)
+        End If
+        Dim code_verifier As String = ApiTatrabanka.GenerateCodeVerifier()
+        Dim code_challenge As String = ApiTatrabanka.Base64UrlEncodeSHA256(code_verifier)
+        Dim redirect_uri As String = Uri.EscapeDataString("https://developer.tatrabanka.sk/oauth2-redirect.html")
+        Dim authorization_endpoint As String = $"{lAdresa}/auth/oauth/v2/authorize?client_id={ApiTatrabanka.clientId}&response_type=code&redirect_uri={redirect_uri}&scope=PREMIUM_PIS:{authorizationId}&state=obnedor&code_challenge={code_challenge}&code_challenge_method=S256"
+        Try
+            Process.Start(authorization_endpoint)
+        Catch ex As Exception
+            Logger?.ReportError(ex)
+            Return (Nothing, Nothing, Nothing)
+        End Try
+        Dim lPresmerovanie As String = Microsoft.VisualBasic.Interaction.InputBox(authorization_endpoint, Text)
+        Dim code As String = ApiTatrabanka.GetQueryParam(lPresmerovanie, "code")
+        If String.IsNullOrEmpty(code) Then
+            Logger?.ReportError("Autorizácia platby nebola dokončená.")
+            Return (Nothing, Nothing, Nothing)
+        End If
+        Return (code, code_verifier, Nothing)
+    End Function
+
+    ''' <summary>
+    ''' The order's payments as one SEPA batch (pain.001.001.03) for the bank's API: Item1 success, Item2 the error,
+    ''' Item3 the document's text, Item4 the document. An instant payment is marked by the service level INST.
+    ''' </summary>
+    Public Shared Function VytvorXmlPreHromadnuPlatbu(prikazHB As PrikazHB, prikaz As tPrikazHlavicka, polozky As XPCollectionSun, okamzitaPlatba As Boolean) As (Boolean, String, String, XDocument)
+        Try
+            Dim ns As XNamespace = "urn:iso:std:iso:20022:tech:xsd:pain.001.001.03"
+            Dim lPolozky As List(Of tPrikazPolozka) = polozky.Cast(Of tPrikazPolozka)().ToList()
+            Dim lSuma As Decimal = lPolozky.Sum(Function(p) p.Ciastka)
+            Dim lId As String = $"{prikaz.Cislo}-{Now:yyyyMMddHHmmss}"
+            Dim lSuma2 = Function(d As Decimal) d.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
+            Dim lPmtInf As New XElement(ns + "PmtInf",
+                New XElement(ns + "PmtInfId", lId),
+                New XElement(ns + "PmtMtd", "TRF"),
+                New XElement(ns + "NbOfTxs", lPolozky.Count),
+                New XElement(ns + "CtrlSum", lSuma2(lSuma)),
+                New XElement(ns + "PmtTpInf", New XElement(ns + "SvcLvl", New XElement(ns + "Cd", If(okamzitaPlatba, "INST", "SEPA")))),
+                New XElement(ns + "ReqdExctnDt", prikaz.DatumSplatnosti.ToString("yyyy-MM-dd")),
+                New XElement(ns + "Dbtr", New XElement(ns + "Nm", prikaz.BankovyUcetOdkial.NazovBankovehoUctu)),
+                New XElement(ns + "DbtrAcct", New XElement(ns + "Id", New XElement(ns + "IBAN", prikaz.BankovyUcetOdkial.IBAN.Replace(" ", "")))),
+                New XElement(ns + "DbtrAgt", New XElement(ns + "FinInstnId", New XElement(ns + "BIC", prikaz.BankovyUcetOdkial.Swift))))
+            For Each p As tPrikazPolozka In lPolozky
+                lPmtInf.Add(New XElement(ns + "CdtTrfTxInf",
+                    New XElement(ns + "PmtId", New XElement(ns + "EndToEndId", $"/VS{p.VariabilnySymbol}/SS{p.SpecifickySymbol}/KS{p.KonstantnySymbol}")),
+                    New XElement(ns + "Amt", New XElement(ns + "InstdAmt", New XAttribute("Ccy", If(p.Mena?.KodMeny, "EUR")), lSuma2(p.Ciastka))),
+                    New XElement(ns + "Cdtr", New XElement(ns + "Nm", p.BankovyUcetKam.NazovBankovehoUctu)),
+                    New XElement(ns + "CdtrAcct", New XElement(ns + "Id", New XElement(ns + "IBAN", p.BankovyUcetKam.IBAN.Replace(" ", "")))),
+                    New XElement(ns + "RmtInf", New XElement(ns + "Ustrd", p.Ucel))))
+            Next
+            Dim lDoc As New XDocument(New XDeclaration("1.0", "UTF-8", Nothing),
+                New XElement(ns + "Document", New XElement(ns + "CstmrCdtTrfInitn",
+                    New XElement(ns + "GrpHdr",
+                        New XElement(ns + "MsgId", lId),
+                        New XElement(ns + "CreDtTm", Now.ToString("yyyy-MM-ddTHH:mm:ss")),
+                        New XElement(ns + "NbOfTxs", lPolozky.Count),
+                        New XElement(ns + "CtrlSum", lSuma2(lSuma)),
+                        New XElement(ns + "InitgPty", New XElement(ns + "Nm", prikaz.BankovyUcetOdkial.NazovBankovehoUctu))),
+                    lPmtInf)))
+            Return (True, "", lDoc.Declaration.ToString() & vbCrLf & lDoc.ToString(), lDoc)
+        Catch ex As Exception
+            Return (False, ex.Message, Nothing, Nothing)
+        End Try
+    End Function
+
 End Class

@@ -197,7 +197,7 @@ Partial Public Class EditSaldoUhrada
         ' analytic accounts.
         If IsJU = True Then
             BindXpoLookupViewGuid(BLookUpEditUcet, NameOf(tPohybClenenie.DruhPohybu), GetView(Of tPohybCleneniePenaznyDennik)(Nothing, Nothing),
-                              NameOf(tPohybCleneniePenaznyDennikBase.PohybClenenieOid),
+                              NameOf(tSaldoPol.PohybClenenieOid),
                               {NameOf(tPohybCleneniePenaznyDennik.DruhPohybu), NameOf(tPohybCleneniePenaznyDennik.NazovPohybu)}, 0)
         Else
             BindXpoLookupView(BLookUpEditUcet, NameOf(tUcetBase.Ucet), GetView(Of tUcetAnalytika)(DataSpolfunEcoSun.DajCriteriaAnalytUcet, Nothing),

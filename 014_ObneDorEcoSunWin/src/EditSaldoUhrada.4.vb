@@ -35,7 +35,7 @@ Partial Public Class EditSaldoUhrada
                     BindXpoLookupView(BLookUpEditDruhKR, "Druh", GetView(Of tDruhUctDokladu)(), BindProperty(NameOf(tSaldoPol.DruhDokladu)), New String() {tDruhUctDokladu.Fields.Druh.PropertyName, tDruhUctDokladu.Fields.Nazov.PropertyName}, EditSaldoKR, 0, -1, NameOf(bLookUpEditBase.EditValue))
                     BindXpoTextEdit(BTextEditCisloKR, NameOf(tSaldoPol.CisloDokladu), EditSaldoKR, EditSaldoKR, False)
                     If IsJU Then
-                        BindXpoLookupView(BLookUpEditUcetKR, NameOf(tSaldoPol.DruhPohybu), GetView(Of tPohybCleneniePenaznyDennik)(), NameOf(tSaldoPol.PohybClenenieOid), New String() {NameOf(tSaldoPol.DruhPohybu), NameOf(tSaldoPol.NazovPohybu)}, EditSaldoKR, 0, -1, NameOf(bLookUpEditBase.EditValue))
+                        BindXpoLookupView(BLookUpEditUcetKR, NameOf(tPohybCleneniePenaznyDennik.DruhPohybu), GetView(Of tPohybCleneniePenaznyDennik)(), NameOf(tSaldoPol.PohybClenenieOid), New String() {NameOf(tPohybCleneniePenaznyDennik.DruhPohybu), NameOf(tPohybCleneniePenaznyDennik.NazovPohybu)}, EditSaldoKR, 0, -1, NameOf(bLookUpEditBase.EditValue))
                     Else
                         BindXpoLookupView(BLookUpEditUcetKR, NameOf(tSaldoPol.Ucet), GetView(Of tUcetAnalytika)(DataSpolfunEcoSun.DajCriteriaAnalytUcet()), BindProperty(NameOf(tSaldoPol.Ucet)), {NameOf(tUcetAnalytika.Ucet), NameOf(tUcetAnalytika.Nazov)}, EditSaldoKR, 0, -1, NameOf(bLookUpEditBase.EditValue))
                     End If
