@@ -427,7 +427,7 @@ Partial Public Class EditOrganizaciaN
             If page Is tabVernostneKarty Then
                 Dim gridZakaznickaKarta As New uPanelGridShopZakaznickaKarta()
                 page.AddPanel(gridZakaznickaKarta, Me.LayNew)
-                gridZakaznickaKarta.InitAsChildEdit(EditObject, NameOf(tOrganizacia.ZakaznickeKarty), GetType(EditShopZakaznickaKarta), AplikaciaWin, True, Nothing, True)
+                gridZakaznickaKarta.InitAsChildEdit(EditObject, NameOf(tOrganizacia.ZakaznickeKarty), CType(AplikaciaWin, AplikaciaWinEcoSun).ManageTimersEcoSun.EcoSunServices.DajTypEditShopZakaznickaKarta(), AplikaciaWin, True, Nothing, True)
             End If
         End If
 

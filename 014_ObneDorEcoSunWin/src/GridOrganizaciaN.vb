@@ -355,7 +355,7 @@ Public Class GridOrganizaciaN
             If page Is tabVernostneKarty Then
                 Dim panel As New uPanelGridShopZakaznickaKarta
                 page.AddPanel(panel, LayNew)
-                panel.InitAsChildPanel(Me.UPanelGridOrganizacia, "ZakaznickeKarty", GetType(EditShopZakaznickaKarta), AplikaciaWin)
+                panel.InitAsChildPanel(Me.UPanelGridOrganizacia, "ZakaznickeKarty", CType(AplikaciaWin, AplikaciaWinEcoSun).ManageTimersEcoSun.EcoSunServices.DajTypEditShopZakaznickaKarta(), AplikaciaWin)
             End If
         End If
 

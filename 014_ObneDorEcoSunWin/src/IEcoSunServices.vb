@@ -9,4 +9,8 @@ Public Interface IEcoSunServices
     ''' Opens part 002's dialog for importing documents from EcoSunOnline (SpolFunES.ImportEcoSunOnline).
     ''' </summary>
     Function DajImportDokladovEcoSunOnline(ByVal oAplikaciaWin As AplikaciaWin) As System.Windows.Forms.Form
+    ''' <summary>
+    ''' Type of part 002's loyalty card edit form (EditShopZakaznickaKarta) for child grids in 014.
+    ''' </summary>
+    Function DajTypEditShopZakaznickaKarta() As Type
 End Interface

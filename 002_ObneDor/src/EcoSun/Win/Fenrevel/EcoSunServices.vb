@@ -39,5 +39,9 @@ Public Class EcoSunServices
         Return New ImportDokladovEcoSunOnline(oAplikaciaWin)
     End Function
 
+    Public Function DajTypEditShopZakaznickaKarta() As Type Implements IEcoSunServices.DajTypEditShopZakaznickaKarta
+        Return GetType(Global.ObneDor.SelneRix.Win.Fenrevel.EditShopZakaznickaKarta)
+    End Function
+
 End Class
 End Namespace
