@@ -356,7 +356,7 @@ Public Class uPanelGridMailingZoznam
 
                     ' A one-item collection makes the merge produce the document for this
                     ' recipient only.
-                    Dim pomXPCollection As New XPCollectionSun(Of tMailZoznam)(adresa.Session, False)
+                    Dim pomXPCollection As New XPCollectionSun(adresa.Session, GetType(tMailZoznam), False)
                     pomXPCollection.Add(adresa)
 
                     Dim okopirovanySubor As String

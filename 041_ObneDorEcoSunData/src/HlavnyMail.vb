@@ -35,4 +35,14 @@ Public Class HlavnyMail
         Return If(lCislo?.Cislo, String.Empty)
     End Function
 
+    ''' <summary>
+    ''' The main e-mail of the organization of the document a yearly attachment belongs to (paragon, document,
+    ''' CPCD, OPF or cash document, in the order of tPrilohaRocna.OrganizaciaNazov); empty when none is set.
+    ''' </summary>
+    Public Shared Function NajdiHlavnyMailPrilohaRocna(Priloha As tPrilohaRocna, LenVlastny As Boolean) As String
+        If Priloha Is Nothing Then Return String.Empty
+        Dim lVlastnik As Object = If(CObj(Priloha.Paragon), If(CObj(Priloha.Doklad), If(CObj(Priloha.DokladCPCD), If(CObj(Priloha.DokladOPF), CObj(Priloha.PokladnicnyDoklad)))))
+        Return NajdiHlavnyMail(lVlastnik, LenVlastny)
+    End Function
+
 End Class

@@ -26,4 +26,18 @@ Partial Public Class tPriloha
         End Get
     End Property
 
+    ''' <summary>
+    ''' Názov súboru prílohy pre odkaz (URL) v HTML reporte (014 RALRAREXExportReportSpravcuHTML): pod týmto názvom sa
+    ''' príloha uloží aj do adresára reportu. Znaky mimo písmen a číslic bez diakritiky, '.', '-' a '_' sa nahradia
+    ''' '_', pridá sa časť Oid (jedinečnosť). Napr. "Zmluva o dielo.pdf" -> "Zmluva_o_dielo_1a2b3c4d.pdf".
+    ''' </summary>
+    Public ReadOnly Property NazovSuboruUniquePreURL As String
+        Get
+            Dim nazov As String = If(NazovSuboru, String.Empty)
+            Dim pripona As String = System.Text.RegularExpressions.Regex.Replace(IO.Path.GetExtension(nazov), "[^A-Za-z0-9.]", "_")
+            Dim zaklad As String = System.Text.RegularExpressions.Regex.Replace(IO.Path.GetFileNameWithoutExtension(nazov), "[^A-Za-z0-9._-]", "_")
+            Return zaklad & "_" & Oid.ToString("N").Substring(0, 8) & pripona
+        End Get
+    End Property
+
 End Class
