@@ -103,6 +103,7 @@ Public Class DatoveProstredie
         lAplikaciaData.oAplikaciaMainData = New AplikaciaMainData()
         Dim lROT As New AppRokObdobieTyp
         lROT.Aplikacia = eAplikaciaTyp.Oasis
+        lROT.Obdobie = Now.Month
         ' Must run before the HlavneRoky lookup below, which needs the year key to exist.
         DoplnKlucROT(cs.Rok, lAplikaciaData)
         lROT.AppRok = lAplikaciaData.ROTDict.HlavneRoky(cs.Rok)
