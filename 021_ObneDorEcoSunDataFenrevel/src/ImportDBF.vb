@@ -138,7 +138,7 @@ Public Class ImportDBF
                                     Prev = Nothing
                                 Else
                                     'je s prevadzkou
-                                    Prev = uo.FindObject(Of tPrevadzka)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=?", tPrevadzka.ColumnNames.Organizacia, tPrevadzka.ColumnNames.IdPrevadzky), Firma.Oid, Prevadzka))
+                                    Prev = uo.FindObject(Of tPrevadzka)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=?", NameOf(tPrevadzka.Organizacia), NameOf(tPrevadzka.IdPrevadzky)), Firma.Oid, Prevadzka))
 
                                     If IsNothing(Prev) Then
                                         RaiseEvent Informuj("! " & DBFfile & " - nenajdená prevádzka podľa SORG!", String.Empty, String.Empty, -2, 0)
@@ -157,7 +157,7 @@ Public Class ImportDBF
                             ' then " (branch)", then "[RozlisenieCennika]". An example is
                             ' "Alfa (12345678) (02)[A]". If the organization is renamed, a new
                             ' list is created instead of the old one being updated.
-                            Dim cen As tCennik = uo.FindObject(Of tCennik)(CriteriaOperator.Parse(String.Format("{0}=?", tCennik.ColumnNames.Nazov), NazovCennika))
+                            Dim cen As tCennik = uo.FindObject(Of tCennik)(CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tCennik.Nazov)), NazovCennika))
                             If IsNothing(cen) Then
                                 cen = New tCennik(uo)
                                 cen.Oid = Guid.Empty
@@ -166,9 +166,9 @@ Public Class ImportDBF
                             ' These settings are written on every run, so manual changes to an
                             ' existing list are overwritten.
                             cen.Charakter = tCennik.eCharakterCennika.odberatelsky
-                            cen.Typ = tCennik.eTypCennika.naFaktury
+                            cen.Typ = tCennik.eTypCennika.Na_zákazníka
                             cen.DruhCeny = eDruhCeny.NeurceneBezDPH
-                            cen.Platnost = tCennik.ePlatnost.naIntervale
+                            cen.Platnost = tCennik.ePlatnost.Platný_Od_Do
                             cen.DatumOd = DatumOd
                             ' The list is valid until the last day of the application year.
                             ' For a calendar year this is 31 December of Rok.
@@ -182,9 +182,9 @@ Public Class ImportDBF
                             'Cennik Firmy
                             Dim cenov As tCennikOrganizacia = Nothing
                             If IsNothing(Prev) Then
-                                cenov = uo.FindObject(Of tCennikOrganizacia)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=?", tCennikOrganizacia.ColumnNames.Cennik, tCennikOrganizacia.ColumnNames.Organizacia), cen.Oid, Firma.Oid))
+                                cenov = uo.FindObject(Of tCennikOrganizacia)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=?", NameOf(tCennikOrganizacia.Cennik), NameOf(tCennikOrganizacia.Organizacia)), cen.Oid, Firma.Oid))
                             Else
-                                cenov = uo.FindObject(Of tCennikOrganizacia)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=? And {2}=?", tCennikOrganizacia.ColumnNames.Cennik, tCennikOrganizacia.ColumnNames.Organizacia, tCennikOrganizacia.ColumnNames.Prevadzka), cen.Oid, Firma.Oid, Prev.Oid))
+                                cenov = uo.FindObject(Of tCennikOrganizacia)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=? And {2}=?", NameOf(tCennikOrganizacia.Cennik), NameOf(tCennikOrganizacia.Organizacia), NameOf(tCennikOrganizacia.Prevadzka)), cen.Oid, Firma.Oid, Prev.Oid))
                             End If
 
                             ' The customer link is created only when missing. The branch is
@@ -207,7 +207,7 @@ Public Class ImportDBF
                                 Dim varKatalog As String = row.Item("cislo").ToString.Trim
                                 ' Items are matched on JKPOV against the catalog number, not
                                 ' on the CK column.
-                                Dim katalog As tKatalog = uo.FindObject(Of tKatalog)(CriteriaOperator.Parse(String.Format("{0}=?", tKatalog.ColumnNames.Cislo), varKatalog))
+                                Dim katalog As tKatalog = uo.FindObject(Of tKatalog)(CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tKatalog.Cislo)), varKatalog))
                                 If IsNothing(katalog) Then
                                     RaiseEvent Informuj("! " & DBFfile & " - " & row.Item("cislo").ToString.Trim & " - nenajdená katalógová karta!", String.Empty, String.Empty, -2, 0)
                                     ' A missing catalog card is reported and skipped, and the
@@ -219,7 +219,7 @@ Public Class ImportDBF
                                     ' throws.
                                     Dim cenaBezDPH As Decimal = row.Item("cenabezdph")
                                     Dim staraCenaBezDPH As Decimal = row.Item("cenastara")
-                                    Dim pol As tCennikPolozka = uo.FindObject(Of tCennikPolozka)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=?", tCennikPolozka.ColumnNames.Cennik, tCennikPolozka.ColumnNames.Katalog), cen.Oid, katalog.Oid))
+                                    Dim pol As tCennikPolozka = uo.FindObject(Of tCennikPolozka)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=?", NameOf(tCennikPolozka.Cennik), NameOf(tCennikPolozka.Katalog)), cen.Oid, katalog.Oid))
                                     If pol Is Nothing Then
                                         pol = New tCennikPolozka(uo) With {
                                             .Cennik = cen,

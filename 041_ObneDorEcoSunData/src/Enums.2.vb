@@ -127,6 +127,8 @@ Public Enum eDruhCeny
     <Description("Zľava")> Zlava
     <Description("Výpredaj")> Vypredaj
     <Description("Novinka")> Novinka
+    ' r8a: member 021's ImportDBF (another version's VFP price-list import) names
+    <Description("Neurčená bez DPH")> NeurceneBezDPH = 4
 End Enum
 
 ''' <summary> Forma uhrady </summary>

@@ -341,6 +341,8 @@ Public Class tCennik
     Public Enum eCharakterCennika
         <Description("Veľkoobchodný cenník")> Veľkoobchodný = 0
         <Description("Maloobchodný cenník")> Maloobchodný = 10
+        ' r8a: member 021's ImportDBF (another version's VFP price-list import) names
+        <Description("Odberateľský cenník")> odberatelsky = 20
     End Enum
 
     ''' <summary>
@@ -374,6 +376,8 @@ Public Class tCennik
         <Description("Cena 6")> Cena_6 = 6
         <Description("Cena 7")> Cena_7 = 7
         <Description("Cena 8")> Cena_8 = 8
+        ' r8a: member 021's ImportDBF names
+        <Description("Katalógová cena")> Katalogova = 9
 
     End Enum
 
@@ -393,6 +397,8 @@ Public Class tCennik
         <Description("Cena 8")> Cena_8 = 8
         <Description("Nákupná cena")> CenaNakup = 9
         <Description("Nákupná cena s ON")> CenaNakupON = 10
+        ' r8a: member 021's ImportDBF names
+        <Description("Hodnotu cenníka")> HodnotuCennika = 11
 
     End Enum
 
