@@ -16,7 +16,8 @@ Partial Public Class ImportExcel
 
     ''' <summary>
     ''' Organizations (ImportXLS/Organizacie/). A row is found by ICO, else by IdOrganizacie, else
-    ''' by name; sposobImportu decides whether existing rows are updated and new ones added.
+    ''' by name; sposobImportu decides whether existing rows are updated and new ones added (Pridaj,
+    ''' the plain import's choice, only adds).
     ''' </summary>
     Private Sub ImportXlsOrganizacie(ByVal openFileDialog As OpenFileDialog, ByVal sposobImportu As eSposobImportu)
         If Not Otazocka(openFileDialog, "Organizácie") Then Exit Sub
@@ -58,7 +59,7 @@ Partial Public Class ImportExcel
                     zapisLogovyRiadok($"Riadok {riadok}: {nazov} - organizácia neexistuje, nepridaná")
                     Continue For
                 End If
-                If Not nova AndAlso sposobImportu = eSposobImportu.IbaPridavat Then
+                If Not nova AndAlso (sposobImportu = eSposobImportu.IbaPridavat OrElse sposobImportu = eSposobImportu.Pridaj) Then
                     zapisLogovyRiadok($"Riadok {riadok}: {nazov} - organizácia existuje, neaktualizovaná")
                     Continue For
                 End If
@@ -156,6 +157,7 @@ Partial Public Class ImportExcel
                     Dim adr As tAdresa = prev.PostovaAdresa
                     If adr Is Nothing Then
                         adr = New tAdresa(uow)
+                        prev.Adresy.Add(adr)
                         prev.PostovaAdresa = adr
                     End If
                     If Not String.IsNullOrEmpty(ulica) Then adr.Ulica = Left(ulica, oAplikaciaData.GetMaxPropertySize(GetType(tAdresa), "Ulica", False))

@@ -126,7 +126,7 @@ Partial Public Class ImportExcelVTZ
                 zariadenie.DruhVtz = druhVtz
                 zariadenie.EvidencneCislo = evidCislo
                 zariadenie.Organizacia = organizacia
-                zariadenie.Nazov = Left(Retazce.RemoveXtraSpaces(GetCellValue(sheet, riadok, colNazov).Trim), oAplikaciaData.GetMaxPropertySize(GetType(tZariadenie), "Nazov", False))
+                zariadenie.Nazov = Left(Retazce.RemoveXtraSpaces(If(GetCellValue(sheet, riadok, colNazov), String.Empty).Trim), oAplikaciaData.GetMaxPropertySize(GetType(tZariadenie), "Nazov", False))
 
                 Dim nazovPrev As String = GetCellValue(sheet, riadok, colPrevadzka)
                 If Not String.IsNullOrEmpty(nazovPrev) AndAlso organizacia IsNot Nothing Then

@@ -111,11 +111,11 @@ Public Class ImportHeliosHelper
         Dim prvok As XElement = koren.Element(XmlElement)
         If prvok Is Nothing Then Return
         Dim typ As eImportType
-        If [Enum].TryParse(CStr(prvok.Element(NameOf(ImportType))), typ) Then Connection.ImportType = typ
-        Connection.ServerName = If(CStr(prvok.Element(NameOf(ServerName))), String.Empty)
-        Connection.Database = If(CStr(prvok.Element(NameOf(Database))), String.Empty)
-        Connection.User = If(CStr(prvok.Element(NameOf(User))), String.Empty)
-        Connection.Password = If(CStr(prvok.Element(NameOf(Password))), String.Empty)
+        If [Enum].TryParse(prvok.Element(NameOf(ImportType))?.Value, typ) Then Connection.ImportType = typ
+        Connection.ServerName = If(prvok.Element(NameOf(ServerName))?.Value, String.Empty)
+        Connection.Database = If(prvok.Element(NameOf(Database))?.Value, String.Empty)
+        Connection.User = If(prvok.Element(NameOf(User))?.Value, String.Empty)
+        Connection.Password = If(prvok.Element(NameOf(Password))?.Value, String.Empty)
     End Sub
 
     ''' <summary>
