@@ -8,4 +8,8 @@ Public Enum VolbaFENREVEL
     Shop_Zmena_platidiel = 18
     ''' <summary>Case 22: the cash-invoice sale of ParagonOid for the document ParentObject; Odpoved is the answer.</summary>
     PredajUhrada = 22
+    ''' <summary>Case 17: ShowEditShopPredajDesiatka, the SHOP sale of the newspaper issue ParentObject through its receipt-invoice ParagonOid.</summary>
+    PredajNoviny_Faktura = 17
+    ''' <summary>Case 50: for a payment document ParentObject (tDokladPEVE) with JeFA, Odpoved = uPanelGridObjednavkyFS.VysporiadatUhradyPF.</summary>
+    ObjektHasAnyFaConnection = 50
 End Enum

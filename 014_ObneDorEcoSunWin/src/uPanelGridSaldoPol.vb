@@ -1005,6 +1005,35 @@ Public Class uPanelGridSaldoPol
     End Sub
 
     ''' <summary>
+    ''' "Vytvoriť ku SHOP uzávierkám PDP": every SHOP closing (issue document of movement 204) whose ledger has a
+    ''' payment without its cash journal line gets the lines through part 2; all are committed together.
+    ''' </summary>
+    Private Sub OpravaShopUzavierkyChybajucaPokladna_part1(sender As Object, e As ItemClickEventArgs)
+        Using uow As New UnitOfWorkEcoSun(Me.ADE)
+            Dim uzavierky As List(Of tDokladVE) = (From d In New XPQuery(Of tDokladVE)(uow)
+                                                  Where d.Typ.TypPohybu.Kod = 204 AndAlso d.Saldo IsNot Nothing
+                                                  Select d).ToList().
+                Where(Function(d) d.Saldo.Polozky.Cast(Of tSaldoPol).Any(Function(sp) sp.Uhrada <> 0 AndAlso sp.OidPenaznyDennikPol.Equals(Guid.Empty))).ToList()
+            If uzavierky.Count = 0 Then
+                Info.Oznam("Všetky SHOP uzávierky majú pokladničné doklady.")
+                Exit Sub
+            End If
+            If Not Info.Yn($"SHOP uzávierky bez pokladničného dokladu: {uzavierky.Count}", "Vytvoriť pokladničné doklady?") Then Exit Sub
+
+            AplikaciaWin.ProgressBarInit("Vytváram pokladničné doklady k SHOP uzávierkam", uzavierky.Count)
+            Dim vykonane As Integer = 0
+            For Each hlavicka In uzavierky
+                vykonane += 1
+                AplikaciaWin.ProgressBarUpdate($"{vykonane}/{uzavierky.Count}", vykonane)
+                OpravaShopUzavierkyChybajucaPokladna_part2(hlavicka)
+            Next
+            uow.CommitChanges()
+            AplikaciaWin.ProgressBarClose()
+        End Using
+        RefreshGrid()
+    End Sub
+
+    ''' <summary>
     ''' Clears PD before building the payment list from the document. At most one charge item and
     ''' one payment item may exist per payment kind; otherwise it throws. Afterwards the ledger and
     ''' all its items take the document's invoice number.

@@ -377,6 +377,15 @@ Public MustInherit Class XpoEcoSunStav
 	End Function
 
 	''' <summary>
+	''' Names of the persisted corrections that subclasses keep (tKartaStavOrganizacia), for
+	''' binding editors to them.
+	''' </summary>
+	Public Const PropNameKorekciaStavu As String = "KorekciaStavu"
+	Public Const PropNameKorekciaStavu2 As String = "KorekciaStavu2"
+	Public Const PropNameKorekciaStavu3 As String = "KorekciaStavu3"
+	Public Const PropNameKorekciaStavu4 As String = "KorekciaStavu4"
+
+	''' <summary>
 	''' Total issued quantity (VE + VI) over the twelve months, without VydajDenny. Nothing is
 	''' stored.
 	''' </summary>
