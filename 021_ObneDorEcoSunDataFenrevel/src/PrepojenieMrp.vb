@@ -182,7 +182,7 @@ Public Class PrepojenieMRP
                                             Dim typ1 As tDokladTyp = Nothing
                                             Dim OID1 As Guid = typDokladu.Oid
                                             typ1 = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse($"{NameOf(XPObjectBase.Oid)} = ?", OID1))
-                                            CType(objednvka, tDoklad).Zdroj = eZdrojOBJD.ZobraitAsOBJP
+                                            CType(objednvka, tDoklad).Zdroj = eZdrojOBJD.MRP
                                             CType(objednvka, tDoklad).OznacX = "M"
 
                                             CType(objednvka, tDoklad).Typ = typ1
@@ -261,7 +261,7 @@ Public Class PrepojenieMRP
                                     ' An item with the same catalogue number already on this
                                     ' order is left unchanged, and its row adds nothing to
                                     ' mnoz.
-                                    polOPF = uow.FindObject(Of tPolOPF)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"{NameOf(tSaldoPol.DokladOVPFD)} = ? And {NameOf(tSaldoPol.SkladKarta)}.{NameOf(tSaldoPol.SkladKarta.Katalog)}.{NameOf(tSaldoPol.SkladKarta.Katalog.Cislo)} = ? ", objednvka, st2(6)))
+                                    polOPF = uow.FindObject(Of tPolOPF)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"{NameOf(tPolOPF.DokladOVPFD)} = ? And {NameOf(tPolOPF.SkladKarta)}.{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Cislo)} = ? ", objednvka, st2(6)))
                                     If polOPF Is Nothing Then
 
                                         ' vytvoranie novej polozky???
@@ -276,12 +276,12 @@ Public Class PrepojenieMRP
 
                                         ' Stock cards are always looked up in and created for
                                         ' the warehouse numbered "00".
-                                        Dim sklad = uow.FindObject(Of tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"{NameOf(tCenovaSkupina.Cislo)}= ? ", censkcislo))
+                                        Dim sklad = uow.FindObject(Of tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"{NameOf(tSklad.Cislo)}= ? ", censkcislo))
                                         If sklad Is Nothing Then
-                                            sklad = uow.FindObject(Of tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"{NameOf(tCenovaSkupina.Cislo)}= ? ", "00"))
+                                            sklad = uow.FindObject(Of tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"{NameOf(tSklad.Cislo)}= ? ", "00"))
                                         End If
 
-                                        karta = uow.FindObject(Of tKarta)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"({NameOf(tSaldoPol.SkladKarta.Katalog)}.{NameOf(tSaldoPol.SkladKarta.Katalog.Cislo)}= ?) And ({NameOf(tKartaSkladova.Sklad)}.{NameOf(tCenovaSkupina.Cislo)} = ?)", c, sklad.Cislo))
+                                        karta = uow.FindObject(Of tKarta)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"({NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Cislo)}= ?) And ({NameOf(tKartaSkladova.Sklad)}.{NameOf(tSklad.Cislo)} = ?)", c, sklad.Cislo))
                                         If karta Is Nothing Then
 
                                             ' vytvra sa karta a katalog s minimlnymi datami, vetky dta budu druhon tt
@@ -297,7 +297,7 @@ Public Class PrepojenieMRP
                                             ' saved.
                                             Using uow2 = New UnitOfWorkEcoSun(uow.AplikaciaData)
 
-                                                Dim vyskladnenieTovaru1 As tKatalog = uow2.FindObject(Of tKatalog)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"{NameOf(tSaldoPol.SkladKarta.Katalog.Cislo)} = ? ", t1))
+                                                Dim vyskladnenieTovaru1 As tKatalog = uow2.FindObject(Of tKatalog)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"{NameOf(tKatalog.Cislo)} = ? ", t1))
                                                 If vyskladnenieTovaru1 Is Nothing Then
                                                     vyskladnenieTovaru1 = New tKatalog(uow2)
                                                     vyskladnenieTovaru1.Cislo = t1
@@ -318,7 +318,7 @@ Public Class PrepojenieMRP
                                                 End If
 
                                                 Dim vyskladnenieTovaru2 As tKarta = New tKartaSkladova(uow2)
-                                                vyskladnenieTovaru2.Typ = eTypKarty.Skladova
+                                                vyskladnenieTovaru2.Typ = eTypKarty.Tovar
                                                 vyskladnenieTovaru2.Katalog = vyskladnenieTovaru1
                                                 ' XPO objects belong to one session, so the
                                                 ' warehouse is loaded again into uow2 before it is

@@ -19,4 +19,7 @@ Public Enum eFunkciaMostika
     FenrevelPrehladNakupu = 35
     ''' <summary>Fenrevel: the discounts of an organization (MostikParams.ParentObject; read only in Zobraz mode), case 3 of the bridge (ShowGridKartaSkupina).</summary>
     OrganizaciaZlavy = 3
+    ''' <summary>Fenrevel: shop sale dialog for the payment of a cash invoice (MostikParams.ParagonOid, PomocnyObjekt the
+    ''' shop unit of work), case 10 of the bridge (ShowEditShopPredajUhrada).</summary>
+    SpracovatNaformatovanyPoklDopladDokladNaFormatovanyPD = 10
 End Enum
