@@ -13,12 +13,15 @@ Partial Public Class BaseLinker
     ''' what could not be imported ("" when all went well). The synchronisation date (BaseLinkerObjSyncDatum) moves to
     ''' the start of this run.
     ''' </summary>
-    Public Function ObjednavkySpracujAsync(lOdDatumu As Date, lCezGui As Boolean) As Task(Of (Integer, String))
-        Return Task.Run(Function() ObjednavkySpracuj(lOdDatumu))
+    Public Async Function ObjednavkySpracujAsync(lOdDatumu As Date, lCezGui As Boolean) As Task(Of (Integer, String))
+        Dim lZaciatok As Date = Date.Now
+        Dim lVysledok = Await Task.Run(Function() ObjednavkySpracuj(lOdDatumu))
+        ' The settings are changed on the caller's thread.
+        Nastavenia.BaseLinkerObjSyncDatum = lZaciatok
+        Return lVysledok
     End Function
 
     Private Function ObjednavkySpracuj(lOdDatumu As Date) As (Integer, String)
-        Dim lZaciatok As Date = Date.Now
         Dim lChyby As New System.Text.StringBuilder()
         Dim lPocet As Integer = 0
         Dim lWeb As tWebObchod = Nastavenia.BaseLinkerVyberNastavenia
@@ -77,7 +80,6 @@ Partial Public Class BaseLinker
             End Try
         Next
 
-        Nastavenia.BaseLinkerObjSyncDatum = lZaciatok
         Log($"Import objednávok: {lPocet} naimportovaných")
         If lChyby.Length > 0 Then Log(lChyby.ToString())
         Return (lPocet, lChyby.ToString())

@@ -38,21 +38,19 @@ Partial Public Class BaseLinker
     ''' Sets the Base invoice series (SeriesID of the Oasis settings) that the invoices sent to Base go to: the first
     ''' series of invoices (getSeries, type "normal") when none is set or the set one no longer exists.
     ''' </summary>
-    Public Function NastavInvoiceID() As Task
-        Return Task.Run(
-            Sub()
-                Dim lOdpoved As JObject = Volaj("getSeries", New JObject())
-                Dim lSerie As JArray = If(TryCast(lOdpoved("series"), JArray), New JArray())
-                If lSerie.Any(Function(x) CInt(x("id")) = Nastavenia.SeriesID) Then Return
-                Dim lFaktury As JToken = lSerie.FirstOrDefault(Function(x) String.Equals(CStr(x("type")), "normal", StringComparison.OrdinalIgnoreCase))
-                If lFaktury Is Nothing Then
-                    Log("Na BASE nie je číselný rad faktúr")
-                    Return
-                End If
-                Nastavenia.SeriesID = CInt(lFaktury("id"))
-                Nastavenia.SaveAndCommit()
-                Log($"SeriesID = {Nastavenia.SeriesID}")
-            End Sub)
+    Public Async Function NastavInvoiceID() As Task
+        ' Only the call runs in the background; the settings are changed on the caller's thread.
+        Dim lOdpoved As JObject = Await Task.Run(Function() Volaj("getSeries", New JObject()))
+        Dim lSerie As JArray = If(TryCast(lOdpoved("series"), JArray), New JArray())
+        If lSerie.Any(Function(x) CInt(x("id")) = Nastavenia.SeriesID) Then Return
+        Dim lFaktury As JToken = lSerie.FirstOrDefault(Function(x) String.Equals(CStr(x("type")), "normal", StringComparison.OrdinalIgnoreCase))
+        If lFaktury Is Nothing Then
+            Log("Na BASE nie je číselný rad faktúr")
+            Return
+        End If
+        Nastavenia.SeriesID = CInt(lFaktury("id"))
+        Nastavenia.SaveAndCommit()
+        Log($"SeriesID = {Nastavenia.SeriesID}")
     End Function
 
     ''' <summary>
