@@ -55,8 +55,10 @@ Partial Public Class AplikaciaBase
         Cesty = New Cesty(Me)
         ROTDict = New ROTDict()
         ' Until a year is chosen at log-in, the data stand on the current calendar year and month
-        ' (settings and the audit log read ROT before that).
-        ROT = New AppRokObdobieTyp With {.AppRok = New AppRok With {.Rok = Now.Year.ToString()}, .Obdobie = Now.Month}
+        ' (settings and the audit log read ROT before that); it is one of the years known, so a new
+        ' database gets its row and the first workspace finds it.
+        ROT = New AppRokObdobieTyp With {.AppRok = New AppRok With {.Rok = Now.Year.ToString(), .RokuZaciatok = New Date(Now.Year, 1, 1), .RokuKoniec = New Date(Now.Year, 12, 31)}, .Obdobie = Now.Month}
+        ROTDict.HlavneRoky.Add(ROT.AppRok.Rok, ROT.AppRok)
         If Not pBez Then AplikaciaData = Me
     End Sub
 

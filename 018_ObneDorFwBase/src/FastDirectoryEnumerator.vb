@@ -1,8 +1,9 @@
 Imports System.IO
 
-''' <summary> Lists the files of a folder by name pattern (the names only, without reading file details). </summary>
+''' <summary> Lists the files of a folder by name pattern (the names only, without reading file details); a folder that does not exist has none. </summary>
 Public Class FastDirectoryEnumerator
     Public Shared Function GetFilesArray(ByVal path As String, Optional ByVal searchPattern As String = "*", Optional ByVal searchOption As SearchOption = SearchOption.TopDirectoryOnly) As String()
+        If Not Directory.Exists(path) Then Return New String() {}
         Return Directory.EnumerateFiles(path, searchPattern, searchOption).ToArray()
     End Function
     ''' <summary>The files of a folder (top level), full paths, as My.Computer.FileSystem.GetFiles gives them.</summary>

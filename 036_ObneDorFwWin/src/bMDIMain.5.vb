@@ -36,7 +36,7 @@ Partial Public Class bMDIMain : Inherits bXtraForm
     ''' Shared by all instances and keyed by group caption plus lower-cased menu text, so different
     ''' menus do not overwrite each other's state.
     ''' </summary>
-    Public Shared NavBarExpanded As Dictionary(Of String, Boolean)
+    Public Shared NavBarExpanded As New Dictionary(Of String, Boolean)
 
     ''' <summary>
     ''' Timers stay stopped and permissions stay deferred only while InicializujData runs. If it

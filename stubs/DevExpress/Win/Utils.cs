@@ -293,7 +293,7 @@ namespace DevExpress.Utils
     }
     public partial class ImageCollectionImageOptions { public Image Image { get; set; } }
     /// <summary>A list of images kept with their names (handed on to a Windows Forms ImageList for controls that want one).</summary>
-    public partial class ImageCollection : Component
+    public partial class ImageCollection : Component, ISupportInitialize
     {
         public ImageCollection() { }
         public ImageCollection(IContainer container) { container?.Add(this); }
@@ -303,10 +303,12 @@ namespace DevExpress.Utils
         public ImageList.ImageCollection Images => list.Images;
         readonly ImageList list = new ImageList();
         public ImageList ImageList => list;
-        public void AddImage(Image img) => list.Images.Add(img);
-        public void AddImage(Image img, string name) => list.Images.Add(name, img);
-        public void InsertImage(Image img, string name, Type t, string resourceName, int index) => list.Images.Add(name, img);
-        public void InsertGalleryImage(string name, string path, Image img, int index) => list.Images.Add(name, img);
+        // An absent image (resources without their images) takes a blank one, so image indexes stay in step.
+        public void AddImage(Image img) => list.Images.Add(img ?? Blank());
+        public void AddImage(Image img, string name) => list.Images.Add(name, img ?? Blank());
+        public void InsertImage(Image img, string name, Type t, string resourceName, int index) => list.Images.Add(name, img ?? Blank());
+        public void InsertGalleryImage(string name, string path, Image img, int index) => list.Images.Add(name, img ?? Blank());
+        Image Blank() => new Bitmap(ImageSize.Width, ImageSize.Height);
         public void BeginInit() { }
         public void EndInit() { }
         public static Image GetImageListImage(object images, int index)

@@ -284,6 +284,15 @@ namespace DevExpress.Xpo
                     if (ps.Length == 1 && ps[0].ParameterType.IsAssignableFrom(GetType())) return c.Invoke(new object[] { this });
                 }
                 if (ci.ClassType.GetConstructor(Type.EmptyTypes) != null) return Activator.CreateInstance(t);
+                // A class whose constructor takes only a narrower session (a UnitOfWork subclass) is still read through a
+                // wider one (XPO reads such rows, e.g. a query's projection, without the class's constructor): the object
+                // gets the persistent base's state and then the row's values.
+                if (loading && typeof(PersistentBase).IsAssignableFrom(t))
+                {
+                    var o = System.Runtime.Serialization.FormatterServices.GetUninitializedObject(t);
+                    typeof(PersistentBase).GetConstructor(BindingFlags.Instance | BindingFlags.NonPublic, null, new[] { typeof(Session) }, null).Invoke(o, new object[] { this });
+                    return o;
+                }
                 throw new InvalidOperationException("Class " + t.FullName + " has no constructor taking " + GetType().Name);
             }
             finally { if (loading) loadingDepth--; }

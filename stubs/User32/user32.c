@@ -1,0 +1,16 @@
+/* Stands in for the Windows window manager's user32.dll under Mono (the dll.config files of 014 and 036 map it here).
+ * SendMessage: the program sends WM_SETREDRAW (11) around a main-window rebuild to stop and restart painting;
+ * Mono's Windows Forms paints on its own X11 windows, which take no such message, so it is accepted and
+ * answered 0 as Windows answers it. Other messages are not sent by the program through this entry. */
+int SendMessage(int hWnd, int msg, int wParam, int lParam)
+{
+    (void)hWnd; (void)wParam; (void)lParam;
+    (void)msg;
+    return 0;
+}
+
+/* The same message as the ANSI entry that 036's SuspendControlDrawing declares. */
+int SendMessageA(int hWnd, int msg, int wParam, int lParam)
+{
+    return SendMessage(hWnd, msg, wParam, lParam);
+}
