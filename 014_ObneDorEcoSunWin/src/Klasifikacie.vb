@@ -86,4 +86,5 @@ Public Enum eTypTlaceniaTlacak
     Report
     Snap
     FDF
+    ExcelObjektov
 End Enum

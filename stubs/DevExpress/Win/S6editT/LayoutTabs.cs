@@ -15,7 +15,7 @@ namespace DevExpress.XtraLayout
         internal void ZmenaViditelnosti(bool boloViditelne)
         {
             if (Visible == boloViditelne) return;
-            if (Visible) Shown?.Invoke(this, EventArgs.Empty); else Hidden?.Invoke(this, EventArgs.Empty);
+            if (Visible) { RaiseShowing(); Shown?.Invoke(this, EventArgs.Empty); } else Hidden?.Invoke(this, EventArgs.Empty);
         }
     }
 

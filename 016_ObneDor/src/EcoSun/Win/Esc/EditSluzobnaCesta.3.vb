@@ -19,7 +19,7 @@ Partial Public Class EditSluzobnaCesta
         'Odkladaci objekt(paber) nastavenie
         Odloz.Subor = SuborOdlozVtz
         'nacitanie default
-        If My.Computer.FileSystem.FileExists(Odloz.Subor) Then
+        If Global.ObneDor.My.Computer.FileSystem.FileExists(Odloz.Subor) Then
             ' Without the file, Odloz keeps its current values.
             Odloz.Nacitaj()
         End If

@@ -144,7 +144,7 @@ Partial Public Class EditTrasa2
                         ' the order's start day. Its end reading becomes this order's start
                         ' reading; without one, the vehicle's stored reading is used.
                         oSCPre_PrvyZaznam = (From d In New XPQuery(Of tSluzobnaCesta)(EditUnitOfWork)
-                                             Where d.SCVozidlo.Oid = EditObjectTrasa.SCVozidlo.Oid AndAlso d.SCPrichod.Date <= ParentObject.PrikazZaciatok.Date
+                                             Where d.SCVozidlo.Oid = EditObjectTrasa.SCVozidlo.Oid AndAlso d.SCPrichod.Date <= CType(ParentObject, tPrikazSC).PrikazZaciatok.Date
                                              Order By d.SCPrichod Descending).FirstOrDefault
                         dMaxDatum = 0
                         If oSCPre_PrvyZaznam IsNot Nothing Then
@@ -160,10 +160,10 @@ Partial Public Class EditTrasa2
             Else
                 Dim iPrichod_Max As Date
                 ' Max is safe here because this branch only runs when the order already has legs.
-                iPrichod_Max = CDate((From d As tSluzobnaCesta In ParentObject.SluzobnaCesta
+                iPrichod_Max = CDate((From d As tSluzobnaCesta In CType(ParentObject, tPrikazSC).SluzobnaCesta
                                       Select d.SCPrichod).Max)
                 If iPrichod_Max <> CDate(Nothing) Then
-                    oSC = CType((From d As tSluzobnaCesta In ParentObject.SluzobnaCesta
+                    oSC = CType((From d As tSluzobnaCesta In CType(ParentObject, tPrikazSC).SluzobnaCesta
                                  Where d.SCPrichod = iPrichod_Max).FirstOrDefault, tSluzobnaCesta)
                     If oSC IsNot Nothing Then
                         ' A follow-on leg leaves 2 hours after the latest arrival, e.g. arrival

@@ -1,7 +1,7 @@
 Namespace EcoSun.Win.Esc
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class GridCenaPhl
-    Inherits ObneDor.EcoSun.Win.Esc.bXtraFormEcoSun
+    Inherits ObneDor.EcoSun.Win.bXtraFormEcoSun
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -23,7 +23,7 @@ Partial Class GridKnihaJazd
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridKnihaJazd))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridKnihaJazd = New ObneDor.EcoSun.Win.Esc.uPanelGridKnihaJazd()
+        Me.UPanelGridKnihaJazd = New ObneDor.EcoSun.Win.uPanelGridKnihaJazd()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -91,7 +91,7 @@ Partial Class GridKnihaJazd
 
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridKnihaJazd As ObneDor.EcoSun.Win.Esc.uPanelGridKnihaJazd
+    Friend WithEvents UPanelGridKnihaJazd As ObneDor.EcoSun.Win.uPanelGridKnihaJazd
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
 End Class
 End Namespace

@@ -23,7 +23,7 @@ Partial Class GridVozidla
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridVozidla))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridVozidla = New ObneDor.EcoSun.Win.Esc.uPanelGridVozidla()
+        Me.UPanelGridVozidla = New ObneDor.EcoSun.Win.uPanelGridVozidla()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -91,7 +91,7 @@ Partial Class GridVozidla
 
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridVozidla As ObneDor.EcoSun.Win.Esc.uPanelGridVozidla
+    Friend WithEvents UPanelGridVozidla As ObneDor.EcoSun.Win.uPanelGridVozidla
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
 End Class
 End Namespace

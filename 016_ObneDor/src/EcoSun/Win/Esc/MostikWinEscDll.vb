@@ -14,13 +14,14 @@ Public Class MostikWinEscDll
     Public Overrides Sub InitMdiOkna(ByVal laplikaciwin As AplikaciaWin)
 
 
-        bMDIMain.Okna.Add("BarEscKnihaJazd", New bMDIMain.Okno(GetType(GridKnihaJazdy), "Kniha jázd", Nothing, "ESC", Nothing, "BarEscKnihaJazd", Nothing))
+        bMDIMain.Okna.Add("BarEscKnihaJazd", New bMDIMain.Okno(GetType(GridKnihaJazd), "Kniha jázd", Nothing, "ESC", Nothing, "BarEscKnihaJazd", Nothing))
         bMDIMain.Okna.Add("BarEscNakupPHL", New bMDIMain.Okno(GetType(GridNakupPHL), "Nákup PHL", Nothing, "ESC", Nothing, "BarEscNakupPHL", Nothing))
         bMDIMain.Okna.Add("BarEscOstatneNaklady", New bMDIMain.Okno(GetType(GridOstNaklVozidla), "Ostatné náklady vozidla", Nothing, "ESC", Nothing, "BarEscOstatneNaklady", Nothing))
 
         bMDIMain.Okna.Add("BarEscCestovnePrikazy", New bMDIMain.Okno(GetType(GridSluzobnaCesta), "Cestovné príkazy", Nothing, "ESC", Nothing, "BarEscCestovnePrikazy", Nothing))
         bMDIMain.Okna.Add("BarEscMotoroveVozidla", New bMDIMain.Okno(GetType(GridVozidla), "Motorové vozidlá", Nothing, "ESC", Nothing, "BarEscMotoroveVozidla", Nothing))
         bMDIMain.Okna.Add("BarEscVodici", New bMDIMain.Okno(GetType(GridVodicESC), "Vodiči", Nothing, "ESC", Nothing, "BarEscVodici", Nothing))
+        bMDIMain.Okna.Add("BarEscPrevadzaMotorovehoVozidla", New bMDIMain.Okno(GetType(ObneDor.EcoSun.Win.GridVozidla), "Prevádzka motorového vozidla", Nothing, "ESC", Nothing, "BarEscPrevadzaMotorovehoVozidla", Nothing))
 
         ' This entry has no form and no bar item. It is the group that the lookup-table entries
         ' below name as their fifth argument, so its caption must stay identical to theirs.
@@ -36,6 +37,8 @@ Public Class MostikWinEscDll
         bMDIMain.Okna.Add("BarButtonItemOrganizacieESC", New bMDIMain.Okno(GetType(GridOrganizaciaN), "Organizácia", Nothing, "ESC", "Číselníky", "BarButtonItemOrganizacieESC", Nothing))
         bMDIMain.Okna.Add("BarESCCiselnikySposobCestovania", New bMDIMain.Okno(GetType(GridSposobCestovania), "Spôsob cestovania", Nothing, "ESC", "Číselníky", "BarESCCiselnikySposobCestovania", Nothing))
         bMDIMain.Okna.Add("BarESCCiselnikyNahradyVozidiel", New bMDIMain.Okno(GetType(GridNahradaVozidla), "Náhrady vozidiel", Nothing, "ESC", "Číselníky", "BarESCCiselnikyNahradyVozidiel", Nothing))
+        bMDIMain.Okna.Add("BarESCCiselnikyZoznamMiest", New bMDIMain.Okno(GetType(GridMesta), "Zoznam miest", Nothing, "ESC", "Číselníky", "BarESCCiselnikyZoznamMiest", Nothing))
+        bMDIMain.Okna.Add("BarESCCiselnikyTabulkaVzdialenosti", New bMDIMain.Okno(GetType(GridVzdialenosti), "Tabuľka vzdialeností", Nothing, "ESC", "Číselníky", "BarESCCiselnikyTabulkaVzdialenosti", Nothing))
 
     End Sub
 

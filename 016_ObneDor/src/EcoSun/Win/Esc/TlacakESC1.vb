@@ -79,7 +79,7 @@ Public Class TlacakESC1
 
     Public Overrides Sub ChcemPridatVlastne()
 
-        If oTlacakTree.TypStav = TlacakTreeItem.eTypStav.Vlastne Then
+        If oTlacakTree.TypStav = eTypStav.jeVlastny Then
             Dim lIdTlace As String = oTlacakTree.ParentIndex
         End If
 

@@ -1,7 +1,7 @@
 Imports ObneDor.Fw.Win
 Imports ObneDor.Fw.Data
 
-Namespace SelneRix.Win.Esc
+Namespace EcoSun.Win.Esc
 Public Class EditNahradaVozidla
     ''' <summary>
     ''' Builds the controls only; nothing gets bound to a record.

@@ -3,7 +3,7 @@ Imports ObneDor.Fw.Win
 Imports ObneDor.SelneRix.Win
 Imports ObneDor.SelneRix.Data
 
-Namespace SelneRix.Win.Esc
+Namespace EcoSun.Win.Esc
 Public Class EditSpolucestuje
     Inherits _frmEditDetail
 

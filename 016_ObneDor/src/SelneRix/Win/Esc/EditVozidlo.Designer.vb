@@ -2,7 +2,7 @@ Imports ObneDor.Fw.Win
 Imports DevExpress.XtraLayout
 Imports ObneDor.Fw.Data
 Imports ObneDor.SelneRix.Data
-Namespace SelneRix.Win.Esc
+Namespace EcoSun.Win.Esc
     <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
     Partial Class EditVozidlo
         Inherits ObneDor.Fw.Win._frmEditDetail

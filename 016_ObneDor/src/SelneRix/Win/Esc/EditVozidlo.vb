@@ -1,5 +1,5 @@
 Imports ObneDor.SelneRix.Data
-Namespace SelneRix.Win.Esc
+Namespace EcoSun.Win.Esc
     ''' <summary>
     ''' Edit form for one tMotoroveVozidlo record; each editor is bound to one of its properties.
     ''' </summary>

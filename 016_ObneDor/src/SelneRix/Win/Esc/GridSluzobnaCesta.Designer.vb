@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Esc
+Namespace EcoSun.Win.Esc
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class GridSluzobnaCesta
     Inherits bXtraFormSelneRix
@@ -23,11 +23,11 @@ Partial Class GridSluzobnaCesta
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridSluzobnaCesta))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridSluzobnaCesta1 = New ObneDor.SelneRix.Win.Esc.UPanelGridSluzobnaCesta()
-        Me.UPanelGridVyuctovanie1 = New ObneDor.SelneRix.Win.Esc.uPanelGridVyuctovanie()
+        Me.UPanelGridSluzobnaCesta1 = New ObneDor.EcoSun.Win.Esc.UPanelGridSluzobnaCesta()
+        Me.UPanelGridVyuctovanie1 = New ObneDor.EcoSun.Win.Esc.uPanelGridVyuctovanie()
         Me.UPanelGridPriebeh = New ObneDor.Fw.Win.uPanelGrid()
         Me.UPanelGridDniSC = New ObneDor.Fw.Win.uPanelGrid()
-        Me.UPanelGridSpolucestujeSC = New ObneDor.SelneRix.Win.Esc.uPanelGridSpolucestujuci()
+        Me.UPanelGridSpolucestujeSC = New ObneDor.EcoSun.Win.Esc.uPanelGridSpolucestujuci()
         Me.UPanelGridZalohaSC = New ObneDor.Fw.Win.uPanelGrid()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()

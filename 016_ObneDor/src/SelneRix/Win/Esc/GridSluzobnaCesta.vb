@@ -4,7 +4,7 @@ Imports ObneDor.Fw
 Imports ObneDor.Fw.Win
 
 
-Namespace SelneRix.Win.Esc
+Namespace EcoSun.Win.Esc
 ''' <summary>
 ''' [EN] Form for displaying and managing business trips with grid
 ''' [SK] Formulár pre zobrazenie a správu služobných ciest s gridom
@@ -48,8 +48,8 @@ Public Class GridSluzobnaCesta
     ''' <param name="e">[EN] Event arguments [SK] Argumenty udalosti</param>
     Private Sub GridKmen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        Dim lUow As New SelneRix.Data.UnitOfWorkSelneRix(AplikaciaData)
-        Dim lCollectionSource As Fw.Data.XPServerCollectionSourceSun = New Fw.Data.XPServerCollectionSourceSun(lUow, GetType(ObneDor.SelneRix.Data.tPrikazSC))
+        Dim lUow As New UnitOfWorkSelneRix(AplikaciaData)
+        Dim lCollectionSource As Fw.Data.XPServerCollectionSourceSun = New Fw.Data.XPServerCollectionSourceSun(lUow, GetType(tPrikazSC))
 
 
         ' The main trip grid is set up before the tab panels, because each tab panel is handed it

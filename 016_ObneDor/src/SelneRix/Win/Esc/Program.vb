@@ -7,7 +7,7 @@ Imports Newtonsoft.Json.Linq
 Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Data
 
-Namespace SelneRix.Win.Esc
+Namespace EcoSun.Win.Esc
 
 Module Program
     Private Uow As UnitOfWorkSelneRix

@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Esc
+Namespace EcoSun.Win.Esc
 
 Public Class uPanelGridCisVzdialenosti
 

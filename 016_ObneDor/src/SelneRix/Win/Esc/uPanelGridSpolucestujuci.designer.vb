@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Esc
+Namespace EcoSun.Win.Esc
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class uPanelGridSpolucestujuci
     Inherits ObneDor.Fw.Win.uPanelGrid

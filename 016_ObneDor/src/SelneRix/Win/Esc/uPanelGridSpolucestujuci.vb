@@ -6,7 +6,7 @@ Imports DevExpress.XtraBars
 Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.XtraGrid.Columns
 
-Namespace SelneRix.Win.Esc
+Namespace EcoSun.Win.Esc
 
 Public Class uPanelGridSpolucestujuci
 
