@@ -659,6 +659,15 @@ Public Enum eLHostingDemoFaza
   OvereniePovereni = 1090
   PripravenePoverenia = 1100
   Vybavena = 1150
+  ' The same phases under the names the request panel (027 uPanelGridEFakturaDemoRegistracia) gives them; the
+  ' number in each name is the phase's value.
+  <Global.System.ComponentModel.Browsable(False)> ZistujeSaKlient_1000 = Prijata
+  <Global.System.ComponentModel.Browsable(False)> KontaktCakanie_1020 = CakaNaParticipanta
+  <Global.System.ComponentModel.Browsable(False)> KontaktBezAdresat_1021 = VyziadujeKontroluWebhooku
+  <Global.System.ComponentModel.Browsable(False)> NaOpakovanie_1040 = CakaNaAktivaciu
+  <Global.System.ComponentModel.Browsable(False)> ChybaWebhook_1051 = VyziadujeOverenieKlienta
+  <Global.System.ComponentModel.Browsable(False)> PripravujeSaNotifikacia_1100 = PripravenePoverenia
+  <Global.System.ComponentModel.Browsable(False)> PovolenieNastavene_1150 = Vybavena
 End Enum
 
 ''' <summary>

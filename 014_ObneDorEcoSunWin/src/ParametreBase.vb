@@ -19,7 +19,7 @@ Public Class ParametreBase
     ''' </summary>
     Public Shared PoslednePouzitePocasBehu As Integer = -1
     Public Shared PoslednePouzitePocasBehu1 As Integer
-    Friend lText_XML As WinLicencie
+    Public lText_XML As WinLicencie
     Public Property RezimOknaParametrov As eTypOknaParametrov = eTypOknaParametrov.Standardne
 
     ''' <summary>

@@ -11,6 +11,8 @@ Public Class _frmEditDetail
 
     Public Event AfterSave()
     Public Event BeforeEditObjectSave(ByRef zrusit As Boolean)
+    ''' <summary>Raised after BeforeEditObjectSave (when that did not cancel); setting e.Cancel stops the save.</summary>
+    Public Event BeforeEditObjectSaveCancelable(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
     ''' <summary>Raised once the form has loaded and its saved layout is restored (child panels finish their set-up then).</summary>
     Public Event PoNacitaniRozlozenia()
 
@@ -297,6 +299,9 @@ Public Class _frmEditDetail
         Dim zrusit As Boolean = False
         RaiseEvent BeforeEditObjectSave(zrusit)
         If zrusit Then Return False
+        Dim zrusitSave As New System.ComponentModel.CancelEventArgs()
+        RaiseEvent BeforeEditObjectSaveCancelable(Me, zrusitSave)
+        If zrusitSave.Cancel Then Return False
         RaiseEvent BeforeValidate()
         If Not ValidaciaDat() Then Return False
         _objekt?.Save()

@@ -250,8 +250,12 @@ Public Class DataLicencie
         Throw New NotSupportedException("Aktivačný kľúč vydáva len licenčný server.")
     End Function
 
-    ''' <summary>Copies the licence values (all writable properties but the key) from one licence record to another.</summary>
-    Public Shared Sub PrelozZObjektuDo(ByVal zdroj As tLicencie, ByVal ciel As tLicencie, Optional ByVal ajKluc As Boolean = False)
+    ''' <summary>
+    ''' Copies the licence values (all writable properties but the key) into the first record from the second (the
+    ''' callers: "PrelozZObjektuDo(EditObject, OdlozenaLic)" brings the stored record into the edited one); both are
+    ''' licence records (tLicencie) or activations (tAktivacia), which share tLicencieBase's values.
+    ''' </summary>
+    Public Shared Sub PrelozZObjektuDo(ByVal ciel As tLicencieBase, ByVal zdroj As tLicencieBase, Optional ByVal ajKluc As Boolean = False)
         If zdroj Is Nothing OrElse ciel Is Nothing Then Return
         For Each p In GetType(tLicencieBase).GetProperties(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly)
             If Not p.CanRead OrElse Not p.CanWrite OrElse p.GetIndexParameters().Length > 0 Then Continue For

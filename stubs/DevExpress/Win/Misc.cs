@@ -234,7 +234,6 @@ namespace DevExpress.XtraEditors.DXErrorProvider
         public void RefreshControls() { }
         public void RefreshControl(Control c) { }
         public void BindToDataAndErrors(object dataSource, string dataMember) { DataSource = dataSource; DataMember = dataMember; }
-        public static Image GetErrorIcon(ErrorType t, object o) => SystemIcons.Error.ToBitmap();
     }
     public enum ConditionOperator { None, Equals, NotEquals, Between, NotBetween, Less, Greater, GreaterOrEqual, LessOrEqual, BeginsWith, EndsWith, Contains, NotContains, Like, NotLike, IsBlank, IsNotBlank, AnyOf, NotAnyOf }
     public abstract partial class ValidationRuleBase

@@ -35,7 +35,7 @@ Partial Class ParaKeyGen
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "ParaKeyGen"
-        Me.RezimOknaParametrov = ObneDor.Fw.Win.eTypOknaParametrov.Licencie
+        Me.RezimOknaParametrov = ObneDor.EcoSun.Win.eTypOknaParametrov.AktivaciaESW
         Me.ResumeLayout(False)
 
     End Sub

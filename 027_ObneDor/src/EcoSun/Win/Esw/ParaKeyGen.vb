@@ -144,9 +144,9 @@ Public Class ParaKeyGen
             If Not lText_XML.oNacitaneDataLic.Organizacia Is Nothing Then
                 Dim lReadodMazatSviZiadosti As Boolean = False
                 lText_XML.WebAktivacia()
-                Using lUnit As New UnitOfWorkEcoSun(AplikaciaDataEcoSun.DataLayer)
+                Using lUnit As New UnitOfWorkEcoSun(AplikaciaDataEcoSun.DefaultDataLayerSun)
                     Dim Licencia As tEswOrganizaciaLicencia = Nothing
-                    Dim lstring As String = tLicencie.GetTextDP(lText_XML.LicencnyXml)
+                    Dim lstring As String = DataLicencie.GetTextDP(lText_XML.LicencnyXml)
                     ' A licence is matched on both ICO and the request text from the licence XML,
                     ' so one organisation can hold several licences, one for each distinct text.
                     Licencia = lUnit.FindObject(Of tEswOrganizaciaLicencia)(CriteriaOperator.Parse("ICO = ? and TextLicDP=?", lText_XML.oNacitaneDataLic.Organizacia.ICO, lstring))
@@ -238,7 +238,7 @@ Public Class ParaKeyGen
         pParamParEcoSun = New ParamParEcoSun()
         ' The licence settings object gets its own unit of work, separate from the one used on
         ' save.
-        Dim lNaLic_Data As New tLicencie(New UnitOfWorkEcoSun(AplikaciaDataEcoSun.DataLayer))
+        Dim lNaLic_Data As New tLicencie(New UnitOfWorkEcoSun(AplikaciaDataEcoSun.DefaultDataLayerSun))
 
         If Not otLicencieZiadost Is Nothing Then
             pParamParEcoSun.otLicencieZiadost = otLicencieZiadost
@@ -251,7 +251,7 @@ Public Class ParaKeyGen
             pParamParEcoSun.lOrganizacia = otLicencieZoznam.Partner
         Else
             ' Without a list entry, a new, empty organisation is supplied for the form to edit.
-            oOrganizacia = New tOrganizacia(New UnitOfWorkEcoSun(AplikaciaDataEcoSun.DataLayer))
+            oOrganizacia = New tOrganizacia(New UnitOfWorkEcoSun(AplikaciaDataEcoSun.DefaultDataLayerSun))
             pParamParEcoSun.lOrganizacia = oOrganizacia
         End If
 

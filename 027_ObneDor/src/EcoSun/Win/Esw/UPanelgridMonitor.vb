@@ -128,7 +128,7 @@ Public Class upanelgridMonitor
         If String.IsNullOrEmpty(AkySubor) = False Then
             PomObj.Subor = AkySubor
             ' A missing file leaves the current selection and mamNacitane unchanged.
-            If My.Computer.FileSystem.FileExists(PomObj.Subor) = True Then
+            If Global.ObneDor.My.Computer.FileSystem.FileExists(PomObj.Subor) = True Then
                 PomObj.Nacitaj()
                 PomObj.mamNacitane = True
                 ' Assigning EditValue raises EditValueChanged, which rebuilds and applies the

@@ -199,7 +199,7 @@ Public Class parLicGeneratorKey
         lSubor.RestoreDirectory = True
         If lSubor.ShowDialog = System.Windows.Forms.DialogResult.OK Then
             Dim oReadFile As String = lSubor.FileName
-            If My.Computer.FileSystem.FileExists(oReadFile) = True Then
+            If Global.ObneDor.My.Computer.FileSystem.FileExists(oReadFile) = True Then
                 Dim ostred As New IO.StreamReader(oReadFile)
                 licXml = ostred.ReadToEnd
                 ostred.Close()

@@ -3,10 +3,10 @@ Imports ObneDor.SelneRix.Data.Esw
 Namespace SelneRix.Win.Esw
 Public Class uPanelGridEFakturaDemoRegistracia
 
-    Private ReadOnly Property ADE As Data.AplikaciaDataSelnerix
+    Private ReadOnly Property ADE As AplikaciaDataSelnerix
         Get
             ' CType throws InvalidCastException when the application data is of another type.
-            Return CType(oAplikaciaData, Data.AplikaciaDataSelnerix)
+            Return CType(oAplikaciaData, AplikaciaDataSelnerix)
         End Get
     End Property
 

@@ -1,0 +1,7 @@
+''' <summary>
+''' The grid panels' status-bar choice (uPanelGrid.GridStatusBar, the values of Moznosti) under the name the Esw
+''' registrations grid's designer gives it (027 GridEFakturaPredcasneRegistracie: None, where its sister grids write 0).
+''' </summary>
+Public Enum GridStatusBarEnum
+    None = Moznosti.Predvolene
+End Enum
