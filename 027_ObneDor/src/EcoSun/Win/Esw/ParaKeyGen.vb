@@ -144,7 +144,7 @@ Public Class ParaKeyGen
             If Not lText_XML.oNacitaneDataLic.Organizacia Is Nothing Then
                 Dim lReadodMazatSviZiadosti As Boolean = False
                 lText_XML.WebAktivacia()
-                Using lUnit As New UnitOfWorkEcoSun(AplikaciaDataEcoSun.DefaultDataLayerSun)
+                Using lUnit As New UnitOfWorkEcoSun(AplikaciaDataEcoSun)
                     Dim Licencia As tEswOrganizaciaLicencia = Nothing
                     Dim lstring As String = DataLicencie.GetTextDP(lText_XML.LicencnyXml)
                     ' A licence is matched on both ICO and the request text from the licence XML,
@@ -238,7 +238,7 @@ Public Class ParaKeyGen
         pParamParEcoSun = New ParamParEcoSun()
         ' The licence settings object gets its own unit of work, separate from the one used on
         ' save.
-        Dim lNaLic_Data As New tLicencie(New UnitOfWorkEcoSun(AplikaciaDataEcoSun.DefaultDataLayerSun))
+        Dim lNaLic_Data As New tLicencie(New UnitOfWorkEcoSun(AplikaciaDataEcoSun))
 
         If Not otLicencieZiadost Is Nothing Then
             pParamParEcoSun.otLicencieZiadost = otLicencieZiadost
@@ -251,7 +251,7 @@ Public Class ParaKeyGen
             pParamParEcoSun.lOrganizacia = otLicencieZoznam.Partner
         Else
             ' Without a list entry, a new, empty organisation is supplied for the form to edit.
-            oOrganizacia = New tOrganizacia(New UnitOfWorkEcoSun(AplikaciaDataEcoSun.DefaultDataLayerSun))
+            oOrganizacia = New tOrganizacia(New UnitOfWorkEcoSun(AplikaciaDataEcoSun))
             pParamParEcoSun.lOrganizacia = oOrganizacia
         End If
 
