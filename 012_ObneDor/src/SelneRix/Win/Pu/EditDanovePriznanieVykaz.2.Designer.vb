@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Class EditDanovePriznanieVykaz
     Inherits ObneDor.Fw.Win._frmEditDetail
 

@@ -8,7 +8,7 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.SelneRix.Win
 Imports ObneDor.SelneRix.Data.Pu
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Public Class EditDanovePriznanieVykaz
     Inherits _frmEditDetail
 #Region " Windows Form Designer generated code "

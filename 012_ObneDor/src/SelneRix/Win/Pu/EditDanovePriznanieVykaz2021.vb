@@ -22,7 +22,7 @@ Imports DevExpress.XtraGrid.Columns
 
 #End Region
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 
     Partial Public Class EditDanovePriznanieVykaz2021
         Inherits _frmEditDetail

@@ -1,6 +1,6 @@
 Imports ObneDor.Fw.Data
 Imports ObneDor.SelneRix.Data
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Public Class EditDanovePriznanieVykaz2022
     Inherits ObneDor.Fw.Win._frmEditDetail
 

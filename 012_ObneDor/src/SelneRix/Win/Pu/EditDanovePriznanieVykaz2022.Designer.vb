@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Public Class EditDanovePriznanieVykaz2022
     Inherits ObneDor.Fw.Win._frmEditDetail
 

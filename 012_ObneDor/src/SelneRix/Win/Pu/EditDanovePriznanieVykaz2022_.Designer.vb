@@ -10,7 +10,7 @@ Imports DevExpress.XtraBars
 Imports DevExpress.XtraBars.Docking
 Imports DevExpress.XtraEditors
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Class EditDanovePriznanieVykaz2022
     Inherits ObneDor.Fw.Win._frmEditDetail
 

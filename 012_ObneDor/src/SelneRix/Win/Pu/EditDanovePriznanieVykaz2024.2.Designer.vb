@@ -2,7 +2,7 @@ Imports DevExpress.XtraEditors
 Imports ObneDor.SelneRix.Data
 Imports ObneDor.SelneRix.Win
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Public Class EditDanovePriznanieVykaz2024
     Inherits ObneDor.Fw.Win._frmEditDetail
 

@@ -1,6 +1,6 @@
 Imports ObneDor.Fw.Base
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Public Class EditDanovePriznanieVykazJU
     Inherits Fw.Win._frmEditDetail
 

@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 
 Partial Public Class EditDanovePriznanieVykazJU_2024
 

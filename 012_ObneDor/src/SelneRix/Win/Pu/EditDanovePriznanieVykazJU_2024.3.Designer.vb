@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Class EditDanovePriznanieVykazJU_2024
     Inherits ObneDor.Fw.Win._frmEditDetail
 

@@ -16,7 +16,7 @@ Imports DevExpress.XtraReports.UI
 Imports DevExpress.XtraReports.UserDesigner
 Imports DevExpress.XtraEditors.Repository
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Public Class EditDanovePriznanieVykazJU_2024
 
     Inherits _frmEditDetail

@@ -3,7 +3,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Public Class EditDanovePriznanieVykazJU_2024
     Inherits ObneDor.Fw.Win._frmEditDetail
 

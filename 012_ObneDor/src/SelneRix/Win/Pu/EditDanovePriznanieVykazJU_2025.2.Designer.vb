@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Public Class EditDanovePriznanieVykazJU_2025
     Inherits ObneDor.Fw.Win._frmEditDetail
 

@@ -2,7 +2,7 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Win
 Imports DevExpress.XtraEditors.Repository
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Public Class EditDanovePriznanieVykazJU_2025
     Inherits _frmEditDetail
 

@@ -1,7 +1,7 @@
 Option Strict On
 Option Explicit On
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Class EditDmvVykazDetail_2025
     Inherits ObneDor.Fw.Win._frmEditDetail
 

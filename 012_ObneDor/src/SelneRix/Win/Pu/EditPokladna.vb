@@ -5,7 +5,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.SelneRix.Data
 Imports DevExpress.Data.Filtering
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Public Class EditPokladna
     Inherits ObneDor.Fw.Win._frmEditDetail
 

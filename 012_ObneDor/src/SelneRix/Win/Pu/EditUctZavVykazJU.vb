@@ -4,7 +4,7 @@ Imports ObneDor.SelneRix.Data.Pu
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
     Partial Public Class EditUctZavVykazJU
         Inherits ObneDor.Fw.Win._frmEditDetail
 

@@ -4,7 +4,7 @@ Imports ObneDor.Fw.Win
 Imports System.Data.SqlClient
 
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Public Class ImportWinPU2
     Inherits ObneDor.SelneRix.Win.Pu.ImportWinVfp
 

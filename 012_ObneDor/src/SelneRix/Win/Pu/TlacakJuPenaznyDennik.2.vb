@@ -6,7 +6,7 @@ Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraEditors
 Imports System.Linq
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Public Class TlacakJuPenaznyDennik
     Inherits TlacakSelneRix
 

@@ -9,7 +9,7 @@ Imports ObneDor.SelneRix.Win.Pu.Report
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Public Class TlacakJuPenaznyDennik
     Inherits TlacakSelneRix
     Private UnitOfWorkSelneRix As UnitOfWorkSelneRix

@@ -3,7 +3,7 @@ Imports ObneDor.SelneRix.Data
 Imports DevExpress.Data.ExpressionEditor
 Imports ObneDor.Fw.Data
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 
     Partial Public Class TlacakPuMajetok
         Inherits TlacakSelneRix

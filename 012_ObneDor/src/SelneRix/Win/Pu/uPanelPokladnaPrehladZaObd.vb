@@ -12,7 +12,7 @@ Imports DevExpress.Xpo
 Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Base
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 Partial Public Class uPanelPokladnaPrehladZaObd
     Inherits uPanelEmpty
 
