@@ -15,77 +15,11 @@ Partial Public Class EditDanovePriznanieVykaz2021
 
     Private napocet As Boolean
 
-    Friend WithEvents Strana1 As Fw.Win.bLayoutControlGroup
-    Friend WithEvents BTs16dic As Fw.Win.bTextEdit
-    Friend WithEvents BTs15dic As Fw.Win.bTextEdit
-    Friend WithEvents BTs14dic As Fw.Win.bTextEdit
     ''' <summary>
     ''' The two refund check boxes are turned into S13sposobPlatby in the BeforeEditObjectSave
     ''' handler.
     ''' </summary>
-    Friend WithEvents BChs13ziadamUcet As Fw.Win.bCheckEdit
-    Friend WithEvents BChs13ziadamPoukazkou As Fw.Win.bCheckEdit
-    Friend WithEvents BTs14par13cislo As Fw.Win.bTextEdit
-    Friend WithEvents BCs14par13r02 As Fw.Win.bCalcEdit
-    Friend WithEvents BTs14par13softver As Fw.Win.bTextEdit
-    Friend WithEvents BCs14par13r01 As Fw.Win.bCalcEdit
-    Friend WithEvents BCs14par13r03 As Fw.Win.bCalcEdit
-    Friend WithEvents BCs15pocetProjektov As Fw.Win.bCalcEdit
-    Friend WithEvents BCs15projektCislo As Fw.Win.bCalcEdit
-    Friend WithEvents BCs15r01s03odpocet As Fw.Win.bCalcEdit
-    Friend WithEvents BCs15r01s02narok As Fw.Win.bCalcEdit
-    Friend WithEvents BDs15datumR01s01do As Fw.Win.bDateEdit
-    Friend WithEvents BDs15datumR01s01od As Fw.Win.bDateEdit
-    Friend WithEvents BDs15datumRealizacie As Fw.Win.bDateEdit
-    Friend WithEvents BCs15r02s03odpocet As Fw.Win.bCalcEdit
-    Friend WithEvents BCs15r02s02narok As Fw.Win.bCalcEdit
-    Friend WithEvents BDs15datumr02s01do As Fw.Win.bDateEdit
-    Friend WithEvents BDs15datumr02s01od As Fw.Win.bDateEdit
-    Friend WithEvents BCs15r03s03odpocet As Fw.Win.bCalcEdit
-    Friend WithEvents BCs15r03s02narok As Fw.Win.bCalcEdit
-    Friend WithEvents BDs15datumR03s01do As Fw.Win.bDateEdit
-    Friend WithEvents BDs15datumR03s01od As Fw.Win.bDateEdit
-    Friend WithEvents BCs15R04s03odpocet As Fw.Win.bCalcEdit
-    Friend WithEvents BCs15R04s02narok As Fw.Win.bCalcEdit
-    Friend WithEvents BDs15datumR04s01do As Fw.Win.bDateEdit
-    Friend WithEvents BDs15datumR04s01od As Fw.Win.bDateEdit
-    Friend WithEvents BCs15R09 As Fw.Win.bCalcEdit
-    Friend WithEvents BCs15R08 As Fw.Win.bCalcEdit
-    Friend WithEvents BCs15R07 As Fw.Win.bCalcEdit
-    Friend WithEvents BCs15R06 As Fw.Win.bCalcEdit
-    Friend WithEvents BCs15R05s03odpocet As Fw.Win.bCalcEdit
-    Friend WithEvents BCs15R05s02narok As Fw.Win.bCalcEdit
-    Friend WithEvents BDs15datumR05s01do As Fw.Win.bDateEdit
-    Friend WithEvents BDs15datumR05s01od As Fw.Win.bDateEdit
-    Friend WithEvents BCs16prijimatel1suma As Fw.Win.bCalcEdit
-    Friend WithEvents BCs16prijimatel1poradie As Fw.Win.bCalcEdit
-    Friend WithEvents BTs16prijimatel1cislo As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel1ulica As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel1meno As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel1forma As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel1ico As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel1obec As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel1psc As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel2obec As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel2psc As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel2cislo As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel2ulica As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel2meno As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel2forma As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel2ico As Fw.Win.bTextEdit
-    Friend WithEvents BCs16prijimatel2suma As Fw.Win.bCalcEdit
-    Friend WithEvents BCs16prijimatel2poradie As Fw.Win.bCalcEdit
 
-    Friend WithEvents BTs15cieleProjektu As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel3forma As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel3ico As Fw.Win.bTextEdit
-    Friend WithEvents BCs16prijimatel3suma As Fw.Win.bCalcEdit
-    Friend WithEvents BCs16prijimatel3poradie As Fw.Win.bCalcEdit
-    Friend WithEvents BTs16prijimatel3meno As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel3cislo As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel3ulica As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel3obec As Fw.Win.bTextEdit
-    Friend WithEvents BTs16prijimatel3psc As Fw.Win.bTextEdit
 
     ''' <summary>
     ''' Used with BeginInvoke so SetEnableDisable is queued on the form's UI thread.

@@ -7,13 +7,6 @@ Namespace EcoSun.Win.Pu
 Partial Public Class EditDanovePriznanieVykazJU_2024
     Inherits ObneDor.Fw.Win._frmEditDetail
 
-    Friend WithEvents BCs05r47_04odpocet As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCs05r47_03odpocet As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCs05r47_02strata As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCs17r08 As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BD_s01_r12_tin As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BT_s01_r12_do As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BT_s01_r12_od As ObneDor.Fw.Win.bDateEdit
 
 #Region "EditObject"
     Public ReadOnly Property EditObjectDP() As tDanovePriznanieVykazJU
@@ -61,7 +54,6 @@ Partial Public Class EditDanovePriznanieVykazJU_2024
 #End Region
     Dim napocet As Boolean = False
 #Region "DataBinding"
-    Private dtObdobia As DataTable = Nothing
     ''' <summary>
     ''' Inicializácia vlastností (DataBind, PopupFormats,...)
     ''' </summary>

@@ -9,46 +9,6 @@ Namespace EcoSun.Win.Pu
 Partial Public Class EditPokladna
     Inherits ObneDor.Fw.Win._frmEditDetail
 
-    Friend WithEvents BEmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BEmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BTextEditCislo As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BTextEditNazov As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BCheckEditDevizova As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BLookUpEditMena As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents layMena As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLookUpEditDruhDok As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditXpcDruhDokV As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditXpcHS As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditXpcUcet As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BDateEditZavKurzDat As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BDateEditPocStavDat As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents layKRdatum As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLookUpEditXpcZavKurzStrata As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditXpcZavKurzZisk As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents layKRucetZisk As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layKRucetStrata As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCalcEditPocStav As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditZavKurzEur As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditPocStavCM As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents layPocstavCM As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layKRrozdiel As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLookUpEditXpcCisRad As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditXpcCisRadV As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditNulovaP As ObneDor.Fw.Win.bLookUpEdit
-    Friend WithEvents BLookUpEditZakladnaP As ObneDor.Fw.Win.bLookUpEdit
-    Friend WithEvents BLookUpEditNulovaV As ObneDor.Fw.Win.bLookUpEdit
-    Friend WithEvents BLookUpEditZakladnaV As ObneDor.Fw.Win.bLookUpEdit
-    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutControlItem25 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutControlItem26 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutControlItem27 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents SimpleLabelItem2 As DevExpress.XtraLayout.SimpleLabelItem
-    Friend WithEvents lblKR As DevExpress.XtraLayout.SimpleLabelItem
-    Friend WithEvents BLookUpEditZavKurzDruhDokladu As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents layKRdruhDokladu As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BLookUpEditXpcUcetVynosovy As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditXpcUcetNakladovy As ObneDor.Fw.Win.bLookUpEditXpc
 
     ''' <summary>
     ''' This constructor sets up no bindings; only the EDP constructor calls InitProperties.

@@ -15,53 +15,6 @@ Namespace EcoSun.Win.Pu
         Public Delegate Sub InvokeDelegate()
         Private napocet As Boolean
 
-        Friend WithEvents BCheckEditDruhDP1 As ObneDor.Fw.Win.bCheckEdit
-        Friend WithEvents BCheckEditDruhDPdod As ObneDor.Fw.Win.bCheckEdit
-        Friend WithEvents BCheckEditDruhDPopr As ObneDor.Fw.Win.bCheckEdit
-        Friend WithEvents BTs03ico As ObneDor.Fw.Win.bTextEdit
-        Friend WithEvents BTs03DIC As ObneDor.Fw.Win.bTextEdit
-        Friend WithEvents BCs03r04bZasoby As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r04pZasoby As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r03bFinancny As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r03pFinancny As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r02bHmotny As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r02pHmotny As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r01bNehmotny As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r01pNehmotny As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r08bPohladavky As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r08pPohladavky As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r07bVyrobky As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r07pVyrobky As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r06bTovar As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r06pTovar As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r05bMaterial As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r05pMaterial As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r16bRezervy As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r16pRezervy As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r15bMajetok As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r15pMajetok As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r14bOpravne As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r14pOpravne As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r13bPriebezne As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r13pPriebezne As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r12bKratky As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r12pKratky As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r11bBanky As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r11pBanky As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r10bPeniaze As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r10pPeniaze As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r09bKratky As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r09pKratky As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r17bZavazky As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r17pZavazky As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r21bRozdielMZ As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r21pRozdielMZ As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r20bZavazky As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r20pZavazky As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r19bOpravne As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r19pOpravne As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r18bUvery As ObneDor.Fw.Win.bCalcEdit
-        Friend WithEvents BCs03r18pUvery As ObneDor.Fw.Win.bCalcEdit
 
 
         ''' <summary>

@@ -14,7 +14,6 @@ Partial Public Class TlacakJuPenaznyDennik
     Inherits TlacakSelneRix
     Private UnitOfWorkSelneRix As UnitOfWorkSelneRix
 
-    Friend WithEvents BLayoutControlPokladna As bLayoutControlItem
 
 
     ''' <summary>

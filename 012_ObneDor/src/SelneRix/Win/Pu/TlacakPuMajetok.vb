@@ -8,7 +8,6 @@ Namespace EcoSun.Win.Pu
     Partial Public Class TlacakPuMajetok
         Inherits TlacakSelneRix
 
-        Friend WithEvents EditZahrnutVyradenyMajetok As ObneDor.Fw.Win.bCheckEdit
 
         Private Function DajZoznamMajetku(datumOd As Date, datumDo As Date, vybraneHS As List(Of Object), vybraneSkupiny As List(Of Object), vybraneUcty As List(Of Object), vybraneKategorie As List(Of Object)) As List(Of tOdpisovanyMajetok)
             Dim zoznamMajetku As New List(Of tOdpisovanyMajetok)
