@@ -56,6 +56,9 @@ Public Enum eTypStav
     Nic
     MaVlastne
     jeVlastny
+    ' m012: another version's names of a plain row (012 TlacakObjektPu: reports and group rows alike, as Nic here)
+    Normalny = Nic
+    Ziadny = Nic
 End Enum
 
 ''' <summary>

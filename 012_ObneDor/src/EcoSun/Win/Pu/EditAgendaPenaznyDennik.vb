@@ -72,9 +72,9 @@ Partial Public Class EditAgendaPenaznyDennik
 
         ' The four VAT lookups are each filtered by direction (receipt or payment) and by VAT type
         ' (zero or standard). Each one offers only codes that match the reference it sets.
-        BindXpoLookupView(BLookUpEditNulovaP, "Kod", GetView(Of tDphPlnenie)(CriteriaOperator.Parse("PV=? and TypDph=?", eDphPV.Prijem, eDphTyp1.Nulova), Nothing), "DphPlnenieNulovaPrijem!", {"Kod", "Nazov", "TypDph"}, 0)
+        BindXpoLookupView(BLookUpEditNulovaP, "Kod", GetView(Of tDphPlnenie)(CriteriaOperator.Parse("PV=? and TypDph=?", eDphPV.Prijem, eDphTyp1.Nulová), Nothing), "DphPlnenieNulovaPrijem!", {"Kod", "Nazov", "TypDph"}, 0)
         BindXpoLookupView(BLookUpEditZakladnaP, "Kod", GetView(Of tDphPlnenie)(CriteriaOperator.Parse("PV=? and TypDph=?", eDphPV.Prijem, eDphTyp1.Zakladna), Nothing), "DphPlneniePrijem!", {"Kod", "Nazov", "TypDph"}, 0)
-        BindXpoLookupView(BLookUpEditNulovaV, "Kod", GetView(Of tDphPlnenie)(CriteriaOperator.Parse("PV=? and TypDph=?", eDphPV.Vydaj, eDphTyp1.Nulova), Nothing), "DphPlnenieNulovaVydaj!", {"Kod", "Nazov", "TypDph"}, 0)
+        BindXpoLookupView(BLookUpEditNulovaV, "Kod", GetView(Of tDphPlnenie)(CriteriaOperator.Parse("PV=? and TypDph=?", eDphPV.Vydaj, eDphTyp1.Nulová), Nothing), "DphPlnenieNulovaVydaj!", {"Kod", "Nazov", "TypDph"}, 0)
         BindXpoLookupView(BLookUpEditZakladnaV, "Kod", GetView(Of tDphPlnenie)(CriteriaOperator.Parse("PV=? and TypDph=?", eDphPV.Vydaj, eDphTyp1.Zakladna), Nothing), "DphPlnenieVydaj!", {"Kod", "Nazov", "TypDph"}, 0)
 
 
@@ -87,8 +87,8 @@ Partial Public Class EditAgendaPenaznyDennik
 
         ' NameOf keeps the criteria valid if the PV property is renamed. Receipt and payment each
         ' list only movements of their own direction.
-        BindXpoLookupView(BLookUpEditXpcCVprijem, "DruhPohybu", GetView(Of tPohybCleneniePenaznyDennik)(CriteriaOperator.Parse($"{NameOf(tPohybCleneniePenaznyDennik.PV)} = ?", eJUPV.Prijem), Nothing), "PohybPrijemCV!", {"DruhPohybu", "NazovPohybu"}, 0)
-        BindXpoLookupView(BLookUpEditXpcCVvydavok, "DruhPohybu", GetView(Of tPohybCleneniePenaznyDennik)(CriteriaOperator.Parse($"{NameOf(tPohybCleneniePenaznyDennik.PV)} = ?", eJUPV.Vydaj), Nothing), "PohybVydajCV!", {"DruhPohybu", "NazovPohybu"}, 0)
+        BindXpoLookupView(BLookUpEditXpcCVprijem, "DruhPohybu", GetView(Of tPohybCleneniePenaznyDennik)(CriteriaOperator.Parse($"{NameOf(tPohybCleneniePenaznyDennik.PV)} = ?", eJUPV.Príjem), Nothing), "PohybPrijemCV!", {"DruhPohybu", "NazovPohybu"}, 0)
+        BindXpoLookupView(BLookUpEditXpcCVvydavok, "DruhPohybu", GetView(Of tPohybCleneniePenaznyDennik)(CriteriaOperator.Parse($"{NameOf(tPohybCleneniePenaznyDennik.PV)} = ?", eJUPV.Výdaj), Nothing), "PohybVydajCV!", {"DruhPohybu", "NazovPohybu"}, 0)
         BindXpoLookupView(BLookUpEditXpcUctDoklad, "Druh", GetView(Of tDruhUctDokladu)(Nothing, Nothing), "UctDoklad!", {"Druh", "Nazov"}, 0)
         ' These two lookups have no filter, so they offer movements of both directions.
         BindXpoLookupView(BLookUpEditXpcPrijem, "DruhPohybu", GetView(Of tPohybCleneniePenaznyDennik)(Nothing, Nothing), "PrijemJU!", {"DruhPohybu", "NazovPohybu"}, 0)

@@ -107,11 +107,11 @@ Partial Public Class EditDanovePriznanieVykaz2025
 			BCheckEditDruhDP1.Checked = True
 			BCheckEditDruhDPopr.Checked = False
 			BCheckEditDruhDPdod.Checked = False
-		ElseIf CType(EditObject, tDanovePriznanieVykaz).DruhDanovehoPriznania = eDppoDruhPriznania.OpravneDanovePriznanie Then
+		ElseIf CType(EditObject, tDanovePriznanieVykaz).DruhDanovehoPriznania = eDppoDruhPriznania.Opravné_daňové_priznanie Then
 			BCheckEditDruhDP1.Checked = False
 			BCheckEditDruhDPopr.Checked = True
 			BCheckEditDruhDPdod.Checked = False
-		ElseIf CType(EditObject, tDanovePriznanieVykaz).DruhDanovehoPriznania = eDppoDruhPriznania.DodatocneDanovePriznanie Then
+		ElseIf CType(EditObject, tDanovePriznanieVykaz).DruhDanovehoPriznania = eDppoDruhPriznania.Dodatočné_daňové_priznanie Then
 			BCheckEditDruhDP1.Checked = False
 			BCheckEditDruhDPopr.Checked = False
 			BCheckEditDruhDPdod.Checked = True

@@ -26,7 +26,7 @@ Partial Class EditDennikSablona
         Me.BTextEditVS = New ObneDor.Fw.Win.bTextEdit()
         Me.BSpinEditDen = New ObneDor.Fw.Win.bSpinEdit()
         Me.btnZrusitDPH = New ObneDor.Fw.Win.bSimpleButton()
-        Me.UPanelGridDPH1 = New ObneDor.EcoSun.Win.Pu.uPanelGridDPH()
+        Me.UPanelGridDPH1 = New ObneDor.EcoSun.Win.uPanelGridDPH()
         Me.UcPolozkyTlacitka1 = New ObneDor.Fw.Win.ucPolozkyTlacitka()
         Me.UPanelGridPol = New ObneDor.Fw.Win.uPanelGrid()
         Me.BCalcEditDL = New ObneDor.Fw.Win.bCalcEdit()
@@ -1063,7 +1063,7 @@ Partial Class EditDennikSablona
     Friend WithEvents BTextEditPopis As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents SimpleSeparator1 As DevExpress.XtraLayout.SimpleSeparator
-    Friend WithEvents UPanelGridDPH1 As ObneDor.EcoSun.Win.Pu.uPanelGridDPH
+    Friend WithEvents UPanelGridDPH1 As ObneDor.EcoSun.Win.uPanelGridDPH
     Friend WithEvents LayoutControlGroup2 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents btnDPH As ObneDor.Fw.Win.bSimpleButton

@@ -64,9 +64,9 @@ Partial Public Class EditDmvVykazDetail
             ' here because the form has no base-rate box for M.
             rtn = "Základná sadzba."
             If (jednaDva = 1) Then
-                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.ZakladnaSadzba
+                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Zakladna_sadzba
             Else
-                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.ZakladnaSadzba
+                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Zakladna_sadzba
             End If
         End If
         Return rtn
@@ -110,9 +110,9 @@ Partial Public Class EditDmvVykazDetail
             ' for it.
             rtn = "Základná sadzba."
             If (jednaDva = 1) Then
-                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.ZakladnaSadzba
+                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Zakladna_sadzba
             Else
-                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.ZakladnaSadzba
+                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Zakladna_sadzba
             End If
         ElseIf pocetMes >= 145 And pocetMes <= 156 Then
             ' From here on the rate goes up instead of down.

@@ -50,7 +50,7 @@ Partial Public Class EditDmvVykazDetail_2025
             BindXpoCheckEdit(BCheckEditElektrickyPohon, NameOf(tDmvVykazDetail.Vozidlo) + "." + NameOf(tMotoroveVozidlo.VozidloElektrickyPohon))
             ' The suspension and body-type boxes are not bound. They are only set to checked from
             ' the vehicle's enums. Nothing shown here writes them back on save.
-            If EditDetail.Vozidlo.TypHnacichNaprav = eDmvTypHnacichNaprav.VZDUCHOVE_PRUZENIE Then
+            If EditDetail.Vozidlo.TypHnacichNaprav = eDmvTypHnacichNaprav.VzduchovéPruženie Then
                 BCheckEditVzduchPruzenie.Checked = True
             End If
             If EditDetail.Vozidlo.TypHnacichNaprav = eDmvTypHnacichNaprav.INE_PRUZENIE Then BCheckEditInePruzenie.Checked = True

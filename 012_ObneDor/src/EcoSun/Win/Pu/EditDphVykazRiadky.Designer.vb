@@ -27,7 +27,7 @@ Partial Class EditDphVykazRiadky
         Dim SerializableAppearanceObject3 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
         Dim SerializableAppearanceObject4 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridDPH1 = New ObneDor.EcoSun.Win.Pu.uPanelGridDPH()
+        Me.UPanelGridDPH1 = New ObneDor.EcoSun.Win.uPanelGridDPH()
         Me.BSpinEditSuma = New ObneDor.Fw.Win.bCalcEditBold()
         Me.UPanelGridDetaily = New ObneDor.Fw.Win.uPanelGrid()
         Me.BTextEditPopis = New ObneDor.Fw.Win.bTextEdit()

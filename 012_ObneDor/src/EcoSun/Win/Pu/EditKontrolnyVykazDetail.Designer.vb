@@ -27,7 +27,7 @@ Partial Class EditKontrolnyVykazDetail
         Dim SerializableAppearanceObject9 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
         Dim SerializableAppearanceObject10 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridDphZdroj = New ObneDor.EcoSun.Win.Pu.uPanelGridDPH()
+        Me.UPanelGridDphZdroj = New ObneDor.EcoSun.Win.uPanelGridDPH()
         Me.BSpinEditSuma = New ObneDor.Fw.Win.bCalcEditBold()
         Me.BLookUpEditPlnenieDPH = New ObneDor.Fw.Win.bLookUpEditXpc()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()

@@ -43,7 +43,7 @@ Partial Class EditKontrolnyVykazRiadky
         Dim SerializableAppearanceObject12 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.UPanelGridXml = New ObneDor.Fw.Win.uPanelGrid()
-        Me.UPanelGridDPH1 = New ObneDor.EcoSun.Win.Pu.uPanelGridDPH()
+        Me.UPanelGridDPH1 = New ObneDor.EcoSun.Win.uPanelGridDPH()
         Me.BSpinEditSuma = New ObneDor.Fw.Win.bCalcEditBold()
         Me.UPanelGridDetaily = New ObneDor.Fw.Win.uPanelGrid()
         Me.BTextEditPopis = New ObneDor.Fw.Win.bTextEdit()

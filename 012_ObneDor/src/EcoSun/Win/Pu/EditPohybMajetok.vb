@@ -297,10 +297,10 @@ Public Class EditPohybMajetok
   ''' Both the object and the editor are set, so the editor shows the value at once.
   ''' </summary>
   Private Sub NastavOdpisNezmeneny()
-    EditObjectPohyb.DanovyOdpis = eMajetokOdpis.Nezmeneny
-    BImageComboBoxEditDanovyOdpis.EditValue = eMajetokOdpis.Nezmeneny
-    EditObjectPohyb.UctovnyOdpis = eMajetokOdpis.Nezmeneny
-    BImageComboBoxEditUctovnyOdpis.EditValue = eMajetokOdpis.Nezmeneny
+    EditObjectPohyb.DanovyOdpis = eMajetokOdpis.Nezmenený
+    BImageComboBoxEditDanovyOdpis.EditValue = eMajetokOdpis.Nezmenený
+    EditObjectPohyb.UctovnyOdpis = eMajetokOdpis.Nezmenený
+    BImageComboBoxEditUctovnyOdpis.EditValue = eMajetokOdpis.Nezmenený
   End Sub
   Private Sub NastavLayoutUzOdpisovany(ByVal value As Boolean)
     layZaciatokOdpisovania.ContentVisible = value

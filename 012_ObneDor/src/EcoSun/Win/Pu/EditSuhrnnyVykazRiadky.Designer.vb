@@ -24,7 +24,7 @@ Partial Class EditSuhrnnyVykazRiadky
         Dim SerializableAppearanceObject1 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.BImageComboBoxEditKod = New ObneDor.Fw.Win.bImageComboBoxEdit()
-        Me.UPanelGridDPH1 = New ObneDor.EcoSun.Win.Pu.uPanelGridDPH()
+        Me.UPanelGridDPH1 = New ObneDor.EcoSun.Win.uPanelGridDPH()
         Me.BSpinEditSuma = New ObneDor.Fw.Win.bCalcEditBold()
         Me.BTextEditIdCislo = New ObneDor.Fw.Win.bTextEdit()
         Me.BTextKodStatu = New ObneDor.Fw.Win.bTextEdit()
@@ -384,7 +384,7 @@ Partial Class EditSuhrnnyVykazRiadky
     Friend WithEvents BSpinEditSuma As ObneDor.Fw.Win.bCalcEditBold
     Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents UPanelGridDPH1 As ObneDor.EcoSun.Win.Pu.uPanelGridDPH
+    Friend WithEvents UPanelGridDPH1 As ObneDor.EcoSun.Win.uPanelGridDPH
     Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
     Friend WithEvents LayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem

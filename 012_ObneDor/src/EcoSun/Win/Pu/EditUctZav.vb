@@ -134,12 +134,12 @@ Public Class EditUctZav
         Me.LayCestanaUlozenieDanPrehladov.ContentVisible = True
 
         Select Case EditObjectVykaz.TypVykazu
-            Case eUctZavTyp.SUVAHA
+            Case eUctZavTyp.Súvaha
                 ' A balance sheet always starts at period 1, and its start-period editor is
                 ' locked.
                 EditObjectVykaz.ObdobieOd = 1
                 BLookUpEditObdOd.Enabled = False
-            Case eUctZavTyp.VYSLEDOVKA
+            Case eUctZavTyp.Výsledovka
                 BLookUpEditObdOd.Enabled = True
 
             Case eUctZavTyp.VlastnyVykaz
@@ -199,9 +199,9 @@ Public Class EditUctZav
                                   "Účtovná závierka za {0}/{1} mikroúčtovnej jednotky", BLookUpEditObdDo.EditValue, AplikaciaData.ROT.AppRok.Rok)
                     End If
                 End If
-            ElseIf EditObjectVykaz.TypVykazu = eUctZavTyp.SUVAHA Then
+            ElseIf EditObjectVykaz.TypVykazu = eUctZavTyp.Súvaha Then
                 BTextEditPopis.EditValue = String.Format("Súvaha za {0}/{1}", BLookUpEditObdDo.EditValue, AplikaciaData.ROT.AppRok.Rok)
-            ElseIf EditObjectVykaz.TypVykazu = eUctZavTyp.VYSLEDOVKA Then
+            ElseIf EditObjectVykaz.TypVykazu = eUctZavTyp.Výsledovka Then
                 BTextEditPopis.EditValue = String.Format("Výsledovka za {0}-{1}/{2}", BLookUpEditObdOd.EditValue, BLookUpEditObdDo.EditValue, AplikaciaData.ROT.AppRok.Rok)
             ElseIf EditObjectVykaz.TypVykazu = eUctZavTyp.CF Then
                 BTextEditPopis.EditValue = String.Format("Cash Flow za {0}-{1}/{2}", BLookUpEditObdOd.EditValue, BLookUpEditObdDo.EditValue, AplikaciaData.ROT.AppRok.Rok)

@@ -186,9 +186,9 @@ Namespace EcoSun.Win.Pu
             Select Case lKontrolnyVykaz.StavDP
                 Case eKontrolnyVykazStav.Riadny
                     lXml.SetElementValueByParentIndex("Identifikacia", 0, "Druh", "R")
-                Case eKontrolnyVykazStav.Opravny
+                Case eKontrolnyVykazStav.Opravný
                     lXml.SetElementValueByParentIndex("Identifikacia", 0, "Druh", "O")
-                Case eKontrolnyVykazStav.Dodatocny
+                Case eKontrolnyVykazStav.Dodatočný
                     lXml.SetElementValueByParentIndex("Identifikacia", 0, "Druh", "D")
             End Select
 

@@ -247,7 +247,7 @@ Public Class ExportToXmlUctZav
                 lXml.SetElementValueByParentPath("//hlavicka/typUzavierky", "typUzavierky", 0, 0, "riadna", "0")
                 lXml.SetElementValueByParentPath("//hlavicka/typUzavierky", "typUzavierky", 0, 0, "mimoriadna", "1")
                 lXml.SetElementValueByParentPath("//hlavicka/typUzavierky", "typUzavierky", 0, 0, "priebezna", "0")
-            Case ObneDor.EcoSun.Data.eUctZavStav.Priebezna
+            Case ObneDor.EcoSun.Data.eUctZavStav.Priebežná
                 lXml.SetElementValueByParentPath("//hlavicka/typUzavierky", "typUzavierky", 0, 0, "riadna", "0")
                 lXml.SetElementValueByParentPath("//hlavicka/typUzavierky", "typUzavierky", 0, 0, "mimoriadna", "0")
                 lXml.SetElementValueByParentPath("//hlavicka/typUzavierky", "typUzavierky", 0, 0, "priebezna", "1")
@@ -516,7 +516,7 @@ Public Class ExportToXmlUctZav
         Dim lCislo As Integer
         Dim lXmlId As String = "r"
         For Each lDPHRiadok As tUctZavRiadok In lDphVykaz.Riadky
-            If lDPHRiadok.Definicia.Vykaz = eUctZavVykaz.Suvaha Then
+            If lDPHRiadok.Definicia.Vykaz = eUctZavVykaz.Súvaha Then
                 lCislo = Convert.ToInt32(Int(lDPHRiadok.Definicia.PorCislo))
                 ' The XML element id comes from the row order number. Int rounds down, then the
                 ' number is padded to three digits and cut to three characters. So 7 gives "r007",
@@ -592,7 +592,7 @@ Public Class ExportToXmlUctZav
         Dim lXmlId As String = "r"
         Dim lCislo As Integer
         For Each lDPHRiadok As tUctZavRiadok In lDphVykaz.Riadky
-            If lDPHRiadok.Definicia.Vykaz = eUctZavVykaz.Suvaha Then
+            If lDPHRiadok.Definicia.Vykaz = eUctZavVykaz.Súvaha Then
                 lCislo = Convert.ToInt32(Int(lDPHRiadok.Definicia.PorCislo))
                 lXmlId = "r" & lCislo.ToString.PadLeft(2, CChar("0")).Substring(0, 2)
 
@@ -714,7 +714,7 @@ Public Class ExportToXmlUctZav
                 lXml.SetElementValueByParentPath("//hlavicka/typUzavierky", "typUzavierky", 0, 0, "riadna", "0")
                 lXml.SetElementValueByParentPath("//hlavicka/typUzavierky", "typUzavierky", 0, 0, "mimoriadna", "1")
                 lXml.SetElementValueByParentPath("//hlavicka/typUzavierky", "typUzavierky", 0, 0, "priebezna", "0")
-            Case ObneDor.EcoSun.Data.eUctZavStav.Priebezna
+            Case ObneDor.EcoSun.Data.eUctZavStav.Priebežná
                 lXml.SetElementValueByParentPath("//hlavicka/typUzavierky", "typUzavierky", 0, 0, "riadna", "0")
                 lXml.SetElementValueByParentPath("//hlavicka/typUzavierky", "typUzavierky", 0, 0, "mimoriadna", "0")
                 lXml.SetElementValueByParentPath("//hlavicka/typUzavierky", "typUzavierky", 0, 0, "priebezna", "1")

@@ -71,10 +71,10 @@ Public Class FormPrecislovanieDokladov
         Or odkialSom = "SocialnyFond" Then
             If TypeOf pokladnaBankaJU Is Data.tAgendaPenaznyDennik Then
                 If BCheckEditPrijmoveDoklady.Checked = True Then
-                    lCriteriaList.Add(TypDokladuAOdDoCriteria(Data.ePoklPohyb.Prijem, BDateEditPrijmoveDokladyOd.DateTime))
+                    lCriteriaList.Add(TypDokladuAOdDoCriteria(Data.ePoklPohyb.Príjem, BDateEditPrijmoveDokladyOd.DateTime))
                 End If
                 If BCheckEditVydavkoveDoklady.Checked = True Then
-                    lCriteriaList.Add(TypDokladuAOdDoCriteria(Data.ePoklPohyb.Vydaj, BDateEditVydavkoveDokladyOd.DateTime))
+                    lCriteriaList.Add(TypDokladuAOdDoCriteria(Data.ePoklPohyb.Výdaj, BDateEditVydavkoveDokladyOd.DateTime))
                 End If
 
                 If lCriteriaList.Count > 0 Then
@@ -95,11 +95,11 @@ Public Class FormPrecislovanieDokladov
         Else
             If TypeOf pokladnaBanka Is Data.tPokladna Then
                 If BCheckEditPrijmoveDoklady.Checked = True Then
-                    lCriteriaList.Add(TypDokladuAOdDoCriteria(Data.ePoklPohyb.Prijem, BDateEditPrijmoveDokladyOd.DateTime))
+                    lCriteriaList.Add(TypDokladuAOdDoCriteria(Data.ePoklPohyb.Príjem, BDateEditPrijmoveDokladyOd.DateTime))
 
                 End If
                 If BCheckEditVydavkoveDoklady.Checked = True Then
-                    lCriteriaList.Add(TypDokladuAOdDoCriteria(Data.ePoklPohyb.Vydaj, BDateEditVydavkoveDokladyOd.DateTime))
+                    lCriteriaList.Add(TypDokladuAOdDoCriteria(Data.ePoklPohyb.Výdaj, BDateEditVydavkoveDokladyOd.DateTime))
 
                 End If
             Else

@@ -206,7 +206,7 @@ Public Class FormSkenovanieBlockovJu
                     .AgendaDennik = Agenda,
                     .Zaradeny = True,
                     .Datum = DateTime.Parse(blocek.IssueDate),
-                    .PV = ePoklPohyb.Prijem
+                    .PV = ePoklPohyb.Príjem
                 }
 
                 Dim druhUctDokladu = uow.GetObjectByKey(Of tDruhUctDokladu)(druhDokladu.Oid)
@@ -216,7 +216,7 @@ Public Class FormSkenovanieBlockovJu
                 pd.DruhDokladu = druhDokladu
                 pd.AplikacnaLogikaVypnuta = False
 
-                Dim cislo = pd.DajMaxCisloDokladu(ePoklPohyb.Prijem)
+                Dim cislo = pd.DajMaxCisloDokladu(ePoklPohyb.Príjem)
                 pd.CisloDokladu = cislo
                 pd.IdBlocku = blocek.ReceiptId
                 pd.PoradoveCisloBlocku = blocek.ReceiptNumber

@@ -29,7 +29,7 @@ Public Class GridUctVlastneVykazy
         Me.UPanelGridVykaz.DC_Postfix = "VV"
         Me.UPanelGridVlastny.DC_Postfix = "VV"
 
-        UPanelGridVlastny.Typ = eUctZavVykaz.Vlastny
+        UPanelGridVlastny.Typ = eUctZavVykaz.Vlastný
 
     End Sub
 

@@ -286,13 +286,13 @@ Namespace EcoSun.Win.Pu
                         ' meaning the analytic account takes the synthetic account's type.
                         Select Case rowTypLiteral
                             Case "A"
-                                rowTyp = eTypUctu.Aktivny
+                                rowTyp = eTypUctu.Aktívny
                             Case "P"
-                                rowTyp = eTypUctu.Pasivny
+                                rowTyp = eTypUctu.Pasívny
                             Case "N"
-                                rowTyp = eTypUctu.Nakladovy
+                                rowTyp = eTypUctu.Nákladový
                             Case "V"
-                                rowTyp = eTypUctu.Vynosovy
+                                rowTyp = eTypUctu.Výnosový
                             Case Else : rowTyp = 0
                         End Select
                     End If
@@ -825,10 +825,10 @@ Namespace EcoSun.Win.Pu
                     ' Vsetky. Letters and full words match in any case.
                     If Not String.IsNullOrEmpty(rowModul) Then
                         Select Case rowModul.ToUpper
-                            Case "V", "VŠETKY" : pp.Modul = eModulPredkontPu.Vsetky
-                            Case "P", "POKLADŇA" : pp.Modul = eModulPredkontPu.pokladna
+                            Case "V", "VŠETKY" : pp.Modul = eModulPredkontPu.Všetky
+                            Case "P", "POKLADŇA" : pp.Modul = eModulPredkontPu.Pokladňa
                             Case "B", "BANKA" : pp.Modul = eModulPredkontPu.banka
-                            Case Else : pp.Modul = eModulPredkontPu.Vsetky
+                            Case Else : pp.Modul = eModulPredkontPu.Všetky
                         End Select
                     End If
 
@@ -836,10 +836,10 @@ Namespace EcoSun.Win.Pu
                     ' ziadny.
                     If Not String.IsNullOrEmpty(rowSaldo) Then
                         Select Case rowSaldo.ToUpper
-                            Case "Z", "ŽIADNY" : pp.ZapisDoNorritec = eSaldoPolTyp.ziadny
-                            Case "U", "ÚHRADA" : pp.ZapisDoNorritec = eSaldoPolTyp.uhrada
+                            Case "Z", "ŽIADNY" : pp.ZapisDoNorritec = eSaldoPolTyp.Žiadny
+                            Case "U", "ÚHRADA" : pp.ZapisDoNorritec = eSaldoPolTyp.Úhrada
                             Case "P", "PREDPIS" : pp.ZapisDoNorritec = eSaldoPolTyp.predpis
-                            Case Else : pp.ZapisDoNorritec = eSaldoPolTyp.ziadny
+                            Case Else : pp.ZapisDoNorritec = eSaldoPolTyp.Žiadny
                         End Select
                     End If
                 End If
@@ -940,9 +940,9 @@ Namespace EcoSun.Win.Pu
                     ' branches would file every intangible asset as tangible. A value matching
                     ' neither word leaves the card's type unchanged.
                     If rowTyp.ToLower.Contains("nehmotny") OrElse rowTyp.ToLower.Contains("nehmotný") Then
-                        evid.Typ = eMajetokTyp.Nehmotny
+                        evid.Typ = eMajetokTyp.Nehmotný
                     ElseIf rowTyp.ToLower.Contains("hmotny") OrElse rowTyp.ToLower.Contains("hmotný") Then
-                        evid.Typ = eMajetokTyp.Hmotny
+                        evid.Typ = eMajetokTyp.Hmotný
                     End If
                 End If
                 ' Druh needs both a configured column and a value. An unknown code sets Druh to
@@ -1167,11 +1167,11 @@ Namespace EcoSun.Win.Pu
         Private Function DajEnumMajetokOdpis(ByVal rowDanovyOdpis As String) As eMajetokOdpis
             If String.IsNullOrEmpty(rowDanovyOdpis) Then Return eMajetokOdpis.Nemenny
             If rowDanovyOdpis.ToLower.Contains("rovnomern") AndAlso rowDanovyOdpis.ToLower.Contains("mesa") Then
-                Return eMajetokOdpis.Rovnomerny
+                Return eMajetokOdpis.Rovnomerný
             ElseIf rowDanovyOdpis.ToLower.Contains("chlen") Then
                 Return eMajetokOdpis.Clenmesicny
             ElseIf rowDanovyOdpis.ToLower.Contains("nezmenen") Then
-                Return eMajetokOdpis.Nezmeneny
+                Return eMajetokOdpis.Nezmenený
             End If
             Return eMajetokOdpis.Nemenny
         End Function
@@ -1304,12 +1304,12 @@ Namespace EcoSun.Win.Pu
         ''' accepted.
         ''' </summary>
         Private Function DajTypMajetku(ByVal hodnota As String) As eMajetokTyp
-            If hodnota Is Nothing Then Return eMajetokTyp.Hmotny
+            If hodnota Is Nothing Then Return eMajetokTyp.Hmotný
             hodnota = hodnota.ToLower.Trim
             Select Case hodnota
-                Case "hmotny", "hmotný", "h" : Return eMajetokTyp.Hmotny
-                Case "nehmotny", "nehmotný", "n" : Return eMajetokTyp.Nehmotny
-                Case Else : Return eMajetokTyp.Hmotny
+                Case "hmotny", "hmotný", "h" : Return eMajetokTyp.Hmotný
+                Case "nehmotny", "nehmotný", "n" : Return eMajetokTyp.Nehmotný
+                Case Else : Return eMajetokTyp.Hmotný
             End Select
         End Function
 

@@ -599,7 +599,7 @@ Public Class ImportIneXstation_Den
                 End If
 
                 iKarta = New tKartaNeskladova(UowK)
-                iKarta.Typ = eTypKarty.Neskladova
+                iKarta.Typ = eTypKarty.Neskladová
                 iKarta.Katalog = iKatalog
                 Dim tmUcet As String
                 tmUcet = "604000"

@@ -752,7 +752,7 @@ Namespace EcoSun.Win.Pu
 			Dim lSaldoPol As tSaldoPol
 
 			lSaldoPol = New tSaldoPol(uow)
-			lSaldoPol.Typ = eSaldoPolTyp.Uhrada
+			lSaldoPol.Typ = eSaldoPolTyp.Úhrada
 			lSaldoPol.Uhrada = uhrada
 			lSaldoPol.Mena = saldo.Mena
 			lSaldoPol.Kurz = saldo.Kurz

@@ -720,7 +720,7 @@ Namespace EcoSun.Win.Pu
 			Dim saldoPol As ObneDor.EcoSun.Data.tSaldoPol
 
 			saldoPol = New ObneDor.EcoSun.Data.tSaldoPol(uow)
-			saldoPol.Typ = eSaldoPolTyp.Uhrada
+			saldoPol.Typ = eSaldoPolTyp.Úhrada
 			saldoPol.Uhrada = uhrada
 			saldoPol.Mena = saldo.Mena
 			saldoPol.Kurz = saldo.Kurz

@@ -104,10 +104,10 @@ Public Class VyberPVHelper
             CriteriaVyber = Nothing
             ' Prijem
         ElseIf DirectCast(lToolbarComboItem, PVItem).Kluc = 1 Then
-            CriteriaVyber = DevExpress.Data.Filtering.CriteriaOperator.Parse(lSPoklPohyb, ePoklPohyb.Prijem)
+            CriteriaVyber = DevExpress.Data.Filtering.CriteriaOperator.Parse(lSPoklPohyb, ePoklPohyb.Príjem)
             ' Vydaj
         ElseIf DirectCast(lToolbarComboItem, PVItem).Kluc = 2 Then
-            CriteriaVyber = DevExpress.Data.Filtering.CriteriaOperator.Parse(lSPoklPohyb, ePoklPohyb.Vydaj)
+            CriteriaVyber = DevExpress.Data.Filtering.CriteriaOperator.Parse(lSPoklPohyb, ePoklPohyb.Výdaj)
         End If
     End Sub
 

@@ -24,7 +24,7 @@ Partial Class EditOssVykazRiadky
         Dim SerializableAppearanceObject1 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
         Me.BLayoutControl1 = New Fw.Win.bLayoutControl()
         Me.BImageComboBoxEditKod = New Fw.Win.bImageComboBoxEdit()
-        Me.UPanelGridDPH1 = New ObneDor.SelneRix.Win.Pu.uPanelGridDPH()
+        Me.UPanelGridDPH1 = New ObneDor.EcoSun.Win.uPanelGridDPH()
         Me.BSpinEditSuma = New Fw.Win.bCalcEditBold()
         Me.BTextEditIdCislo = New Fw.Win.bTextEdit()
         Me.BTextKodStatu = New Fw.Win.bTextEdit()

@@ -55,13 +55,13 @@ Partial Public Class EditPokladna
 
         ' Four VAT supply lookups, one for each pair of direction (receipt or payout) and type
         ' (zero or basic rate). Each editor offers only the codes of its own pair.
-        BindXpoLookupView(BLookUpEditNulovaP, "Kod", GetView(Of tDphPlnenie)(CriteriaOperator.Parse("PV=? and TypDph=?", eDphPV.FakturovanaPrijem, eDphTyp1.Nulova), Nothing),
+        BindXpoLookupView(BLookUpEditNulovaP, "Kod", GetView(Of tDphPlnenie)(CriteriaOperator.Parse("PV=? and TypDph=?", eDphPV.FakturovanaPrijem, eDphTyp1.Nulová), Nothing),
                           "DphPlnenieNulovaPrijem!", New String() {"Kod", "Nazov", "TypDph"}, 0)
         BindXpoLookupView(BLookUpEditZakladnaP, "Kod", GetView(Of tDphPlnenie)(CriteriaOperator.Parse("PV=? and TypDph=?", eDphPV.FakturovanaPrijem, eDphTyp1.Zakladna), Nothing),
                           "DphPlneniePrijem!", New String() {"Kod", "Nazov", "TypDph"}, 0)
 
 
-        BindXpoLookupView(BLookUpEditNulovaV, "Kod", GetView(Of tDphPlnenie)(CriteriaOperator.Parse("PV=? and TypDph=?", eDphPV.FakturovanaVydaj, eDphTyp1.Nulova), Nothing),
+        BindXpoLookupView(BLookUpEditNulovaV, "Kod", GetView(Of tDphPlnenie)(CriteriaOperator.Parse("PV=? and TypDph=?", eDphPV.FakturovanaVydaj, eDphTyp1.Nulová), Nothing),
                           "DphPlnenieNulovaVydaj!", New String() {"Kod", "Nazov", "TypDph"}, 0)
         BindXpoLookupView(BLookUpEditZakladnaV, "Kod", GetView(Of tDphPlnenie)(CriteriaOperator.Parse("PV=? and TypDph=?", eDphPV.FakturovanaVydaj, eDphTyp1.Zakladna), Nothing),
                           "DphPlnenieVydaj!", New String() {"Kod", "Nazov", "TypDph"}, 0)

@@ -32,8 +32,8 @@ Public Class GridUctZavVykaz
         UPanelGridVysledovka.DC_Postfix = "Vysledovka"
 
         UPanelGridSuvaha.BarSubItemFunkcieBase.Visibility = DevExpress.XtraBars.BarItemVisibility.Always
-        UPanelGridSuvaha.Typ = eUctZavVykaz.Suvaha
-        UPanelGridVysledovka.Typ = eUctZavVykaz.Vysledovka
+        UPanelGridSuvaha.Typ = eUctZavVykaz.Súvaha
+        UPanelGridVysledovka.Typ = eUctZavVykaz.Výsledovka
     End Sub
 
     Private Sub GridUcetSyntetika_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -69,10 +69,10 @@ Public Class GridUctZavVykaz
             grpSuvaha.Text = $"Súvaha k {Vykaz.ObdobieDo}/{AplikaciaData.ROT.AppRok.Rok}"
             grpVysledovka.Text = $"Výsledovka k {Vykaz.ObdobieDo}/{AplikaciaData.ROT.AppRok.Rok}"
 
-            If Vykaz.TypVykazu = eUctZavTyp.Suvaha Then
+            If Vykaz.TypVykazu = eUctZavTyp.Súvaha Then
                 grpSuvaha.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                 grpVysledovka.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
-            ElseIf Vykaz.TypVykazu = eUctZavTyp.Vysledovka Then
+            ElseIf Vykaz.TypVykazu = eUctZavTyp.Výsledovka Then
                 grpVysledovka.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                 grpSuvaha.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             Else

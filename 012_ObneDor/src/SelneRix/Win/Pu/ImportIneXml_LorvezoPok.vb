@@ -247,7 +247,7 @@ ByRef pTextNavrat As String) As Boolean
                     ' Prever ci to nie je duplicita.
                     ' Urcenie Pokladne cez cislo PV a cislo Pokladnicneho_dokladu
 
-                    lPohyb = CType(If(listDataPackDoklad0("Druh_Platby").InnerText = "P", ePoklPohyb.Prijem, ePoklPohyb.Vydaj), ePoklPohyb)
+                    lPohyb = CType(If(listDataPackDoklad0("Druh_Platby").InnerText = "P", ePoklPohyb.Príjem, ePoklPohyb.Výdaj), ePoklPohyb)
 
                     ' Cis_Doklad loses its first character and the rest is parsed as the number,
                     ' so "P000123" gives 123. An empty value makes Substring throw, and a
@@ -403,7 +403,7 @@ ByRef pTextNavrat As String) As Boolean
 
         'Parametre pokladnicneho dokladu  
         Dim lPohyb As ePoklPohyb
-        lPohyb = CType(If(listDataPackDoklad0("Druh_Platby").InnerText = "P", ePoklPohyb.Prijem, ePoklPohyb.Vydaj), ePoklPohyb)
+        lPohyb = CType(If(listDataPackDoklad0("Druh_Platby").InnerText = "P", ePoklPohyb.Príjem, ePoklPohyb.Výdaj), ePoklPohyb)
 
         Dim lPokladnaDoklad As Long = 0
         Dim lPokladnaDoklad_String As String
@@ -427,15 +427,15 @@ ByRef pTextNavrat As String) As Boolean
             lPokladnaHlavicka.PV = lPohyb
             ' Urcenie druhu Pokladnicneho_dokladu 
 
-            lPokladnaHlavicka.DruhDokladu = If(lPohyb = ePoklPohyb.Vydaj, lVystavPokladnica.VydajDruhDokladu, lVystavPokladnica.PrijemDruhDokladu)
+            lPokladnaHlavicka.DruhDokladu = If(lPohyb = ePoklPohyb.Výdaj, lVystavPokladnica.VydajDruhDokladu, lVystavPokladnica.PrijemDruhDokladu)
 
             ' Datum must be in the form dd.MM.yyyy, or ParseExact throws.
             lPokladnaHlavicka.Datum = DateTime.ParseExact(listDataPackDoklad0("Datum").InnerText, "dd.MM.yyyy", Nothing)
             lPokladnaHlavicka.Zaradeny = True
-            If lPohyb = ePoklPohyb.Vydaj Then
+            If lPohyb = ePoklPohyb.Výdaj Then
                 lPokladnaHlavicka.Vydaj = 0
             End If
-            If lPohyb = ePoklPohyb.Prijem Then
+            If lPohyb = ePoklPohyb.Príjem Then
                 lPokladnaHlavicka.Prijem = 0
             End If
         Else
@@ -518,7 +518,7 @@ ByRef pTextNavrat As String) As Boolean
 
         Else
 
-            If lPohyb = ePoklPohyb.Prijem Then
+            If lPohyb = ePoklPohyb.Príjem Then
             Else
             End If
             If listDataPackDoklad0("Zarazeni") IsNot Nothing Then
@@ -565,7 +565,7 @@ ByRef pTextNavrat As String) As Boolean
         Dim lUcet As tUcetAnalytika
         Dim lHs As tHS
 
-        If lPokladnaHlavicka.PV = ePoklPohyb.Prijem Then
+        If lPokladnaHlavicka.PV = ePoklPohyb.Príjem Then
             ' Amount texts pass through ChrTran(".", ",") before Convert.ToDecimal, which parses
             ' with the current culture.
             lPokladnaPolozka.PrijemZaklad = Convert.ToDecimal(ChrTran(listDataPackPolozka0("Cast_B_D").InnerText, ".", ","))
@@ -643,7 +643,7 @@ ByRef pTextNavrat As String) As Boolean
                 End If
 
             End If
-        ElseIf lPokladnaHlavicka.PV = ePoklPohyb.Vydaj Then
+        ElseIf lPokladnaHlavicka.PV = ePoklPohyb.Výdaj Then
             lPokladnaPolozka.VydajZaklad = Convert.ToDecimal(ChrTran(listDataPackPolozka0("Cast_B_D").InnerText, ".", ","))
             If listDataPackPolozka0("Cast_DPH") IsNot Nothing Then
                 lPokladnaPolozka.VydajDPH = Convert.ToDecimal(ChrTran(listDataPackPolozka0("Cast_DPH").InnerText, ".", ","))

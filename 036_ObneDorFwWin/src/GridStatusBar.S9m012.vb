@@ -1,0 +1,22 @@
+''' <summary>
+''' m012: more names designer files of 012 (Pu/Ju windows) give the grid panels' status-bar choice
+''' (uPanelGrid.GridStatusBar, the values of Moznosti), as GridStatusBarItems and GridStatusBarType do:
+''' GridSuhrnnyVykaz (bGridStatusBar.TotalRow: the bar with the row count shown), EditKontrolnyVykazRiadky and
+''' GridPokladnicnyDoklad (GridStatusBar.Default), GridPenaznyDennikPol (GridStatusbar.None: no bar),
+''' GridPenaznyDennikDoklad (TypeStatusBarGrid.NotSet).
+''' </summary>
+Public Enum bGridStatusBar
+    [Default] = Moznosti.Predvolene
+    TotalRow = Moznosti.Zobrazit
+End Enum
+
+''' <summary>The same choice as 012's designers name it at this namespace's level (see Pouzivane.Enums.GridStatusBar).</summary>
+Public Enum GridStatusBar
+    [Default] = Moznosti.Predvolene
+    None = Moznosti.Skryt
+End Enum
+
+''' <summary>The same choice as GridPenaznyDennikDoklad's designer names it.</summary>
+Public Enum TypeStatusBarGrid
+    NotSet = Moznosti.Predvolene
+End Enum
