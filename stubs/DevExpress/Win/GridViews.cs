@@ -683,9 +683,11 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool ActiveFilterEnabled { get; set; } = true;
         public ViewFilter ActiveFilter => new ViewFilter(this);
         public string FilterPanelText => activeFilterString;
-        public string FindFilterText { get; private set; } = "";
+        // m012: settable as in the suite (012 GridDavka clears it); setting applies the find filter.
+        string findFilterText = "";
+        public string FindFilterText { get => findFilterText; set => ApplyFindFilter(value); }
         public bool IsFindPanelVisible { get; private set; }
-        public void ApplyFindFilter(string text) { FindFilterText = text ?? ""; OnDataChanged(); }
+        public void ApplyFindFilter(string text) { findFilterText = text ?? ""; OnDataChanged(); }
         public void ShowFindPanel() { IsFindPanelVisible = true; }
         public void HideFindPanel() { IsFindPanelVisible = false; }
         public void ClearColumnsFilter() { ActiveFilterString = ""; foreach (var c in Columns) c.ClearFilter(); }
