@@ -22,7 +22,7 @@ Partial Class EditBankovyDokladPol
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(EditBankovyDokladPol))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.ButtonEditKurz = New ObneDor.EcoSun.Win.Pu.bButtonEditKurz()
+        Me.ButtonEditKurz = New ObneDor.EcoSun.Win.bButtonEditKurz()
         Me.BTextEditPoznamka = New ObneDor.Fw.Win.bMRUEdit()
         Me.BLabelControlBanDok = New ObneDor.Fw.Win.bLabelControl()
         Me.BCalcEditCiastkaCM = New ObneDor.Fw.Win.bCalcEdit()

@@ -123,7 +123,7 @@ Public Class EditBankovyDokladPol
 
         Me.BindSearchLookUpEditLinq(Me.BSearchLookUpOrg, "Nazov", GetQuery(Of tOrganizacia), BindProperty("Organizacia"), SpolFunES.GetStlpceOrganizacia(AplikaciaData), 750, 0)
 
-        Dim zakazky = DataSpolfunEcoSun.GetZakazkyWhere(Of tPripad)(GetQuery(Of tPripad))
+        Dim zakazky = DataSpolfunEcoSun.GetZakazkyWhere(GetQuery(Of tPripad))
 
         ObneDor.Fw.Win.SpolFun.BindSearchLookUpEditLinq(BLookUpEditXpcZakazka, SpolFunES.GetDisplayMemberPripad(AplikaciaData),
                                                         zakazky, BindProperty("Zakazka"), SpolFunES.GetStlpcePripad(AplikaciaData),
@@ -132,7 +132,7 @@ Public Class EditBankovyDokladPol
         Me.BLookUpEditXpcZakazka.VypniEditTlacitka = True
         Me.BindXpoTextEdit(Me.BTextEditPoznamka, "Poznamka")
 
-        Me.BindXpoLookupView(Me.BLookUpEditPredkont, "Kod", GetView(Of tPredkontaciaPU)(DevExpress.Data.Filtering.CriteriaOperator.Parse("Modul=? or Modul=?", eModulPredkontPu.BV, eModulPredkontPu.BV_pol), Nothing),
+        Me.BindXpoLookupView(Me.BLookUpEditPredkont, "Kod", GetView(Of tPredkontaciaPU)(DevExpress.Data.Filtering.CriteriaOperator.Parse("Modul=? or Modul=?", eModulPredkontPu.Banka, eModulPredkontPu.Banka), Nothing),
                                                        BindProperty("PredkontaciaPU"),
                                                        New String() {"Kod", "Nazov", "Ucet.Ucet"}, 0)
 

@@ -24,7 +24,7 @@ Partial Class GridPenaznyDennikPol
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridPenaznyDennikPol))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.UPanelGridRozuctovanie = New ObneDor.Fw.Win.uPanelGrid()
-        Me.UPanelGridPokDok = New ObneDor.EcoSun.Win.Pu.uPanelGridPenaznyDennik()
+        Me.UPanelGridPokDok = New ObneDor.EcoSun.Win.uPanelGridPenaznyDennik()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.BTabbedGroup1 = New ObneDor.Fw.Win.bTabbedGroup()
@@ -230,7 +230,7 @@ Partial Class GridPenaznyDennikPol
 
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
-    Protected WithEvents UPanelGridPokDok As ObneDor.EcoSun.Win.Pu.uPanelGridPenaznyDennik
+    Protected WithEvents UPanelGridPokDok As ObneDor.EcoSun.Win.uPanelGridPenaznyDennik
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents UPanelGridRozuctovanie As ObneDor.Fw.Win.uPanelGrid
     Friend WithEvents BTabbedGroup1 As ObneDor.Fw.Win.bTabbedGroup

@@ -45,7 +45,7 @@ Public Class GridPenaznyDennikSocialnyFond
         ElseIf page Is TabPageDPH Then
             Dim lGridPDPH As New uPanelGridDPH
             page.AddPanel(lGridPDPH, LayNew)
-            lGridPDPH.InitAsChildPanel(UPanelGridPokDok, "DphPolozky", GetType(ObneDor.EcoSun.Win.Pu.EditDph), AplikaciaWin, False, False)
+            lGridPDPH.InitAsChildPanel(UPanelGridPokDok, "DphPolozky", GetType(ObneDor.EcoSun.Win.EditDph), AplikaciaWin, False, False)
         ElseIf page Is TabPagePoznamka Then
             Dim lGridRFT As New RTFpanel
             page.AddUserControl(lGridRFT, Nothing)

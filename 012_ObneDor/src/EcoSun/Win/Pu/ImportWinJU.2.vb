@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Pu
 Partial Public Class ImportWinJU
-    Inherits ObneDor.EcoSun.Win.Pu.ImportWinVfp
+    Inherits ObneDor.EcoSun.Win.ImportWinVfp
 
     Protected Overrides Property strVfpModul As String = "WinJU"
     Protected Overrides Property strVfpPripravaText As String = "Vo WinJU spustite voľbu Systém > Nastavenia > Príprava na prenos dát Dot.Net JU"

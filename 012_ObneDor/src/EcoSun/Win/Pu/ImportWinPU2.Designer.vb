@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Pu
     Partial Class ImportWinPU2
-        Inherits ObneDor.EcoSun.Win.Pu.ImportWinVfp
+        Inherits ObneDor.EcoSun.Win.ImportWinVfp
 
         'NOTE: The following procedure is required by the Windows Form Designer
         'It can be modified using the Windows Form Designer.  
@@ -10,29 +10,29 @@ Namespace EcoSun.Win.Pu
             Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ImportWinPU2))
             Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl
             Me.BSimpleButtonDennik09 = New ObneDor.Fw.Win.bSimpleButton
-            Me.btnDennikPS = New ObneDor.EcoSun.Win.Pu.bButtonImport
+            Me.btnDennikPS = New ObneDor.EcoSun.Win.bButtonImport
             Me.BTextEdit1 = New ObneDor.Fw.Win.bTextEdit
             Me.BCheckEditPokracovatNapriekChybe = New ObneDor.Fw.Win.bCheckEdit
-            Me.btOstatnyEM = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnOdpisovanyEM = New ObneDor.EcoSun.Win.Pu.bButtonImport
+            Me.btOstatnyEM = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnOdpisovanyEM = New ObneDor.EcoSun.Win.bButtonImport
             Me.BCheckEditZachovatCiselniky = New ObneDor.Fw.Win.bCheckEdit
             Me.BCheckEditZachovatNastavenia = New ObneDor.Fw.Win.bCheckEdit
             Me.BSimpleButtonVycistiPU = New ObneDor.Fw.Win.bSimpleButton
             Me.btnImportRest = New ObneDor.Fw.Win.bSimpleButton
             Me.btnImportAll = New ObneDor.Fw.Win.bSimpleButton
-            Me.btnDodod = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnSkupPartnerov = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnOrgJed = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnZakazky = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnAnalytUcty = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnSyntUcty = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnHS = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnUzivatelia = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnVlastnaFirma = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnDruhyDok = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnDph = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnBanPar = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnParPok = New ObneDor.EcoSun.Win.Pu.bButtonImport
+            Me.btnDodod = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnSkupPartnerov = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnOrgJed = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnZakazky = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnAnalytUcty = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnSyntUcty = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnHS = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnUzivatelia = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnVlastnaFirma = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnDruhyDok = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnDph = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnBanPar = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnParPok = New ObneDor.EcoSun.Win.bButtonImport
             Me.BSimpleButton26 = New ObneDor.Fw.Win.bSimpleButton
             Me.BSimpleButton25 = New ObneDor.Fw.Win.bSimpleButton
             Me.btnNacitajVFP = New ObneDor.Fw.Win.bSimpleButton
@@ -45,16 +45,16 @@ Namespace EcoSun.Win.Pu
             Me.BSimpleButtonKoniec = New ObneDor.Fw.Win.bSimpleButton
             Me.BMemoEditImport = New ObneDor.Fw.Win.bMemoEdit
             Me.BButtonAdresaWinOasis = New ObneDor.Fw.Win.bButtonEdit
-            Me.btnPredkont = New ObneDor.EcoSun.Win.Pu.bButtonImport
+            Me.btnPredkont = New ObneDor.EcoSun.Win.bButtonImport
             Me.BSimpleButtonLogSubor = New ObneDor.Fw.Win.bSimpleButton
-            Me.btnDennik = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnPokladna = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnBanka = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnPredkontHB = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnVykazy = New ObneDor.EcoSun.Win.Pu.bButtonImport
-            Me.btnCiselnikyEM = New ObneDor.EcoSun.Win.Pu.bButtonImport
+            Me.btnDennik = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnPokladna = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnBanka = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnPredkontHB = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnVykazy = New ObneDor.EcoSun.Win.bButtonImport
+            Me.btnCiselnikyEM = New ObneDor.EcoSun.Win.bButtonImport
             Me.BTextEditCisloFaPreImport = New ObneDor.Fw.Win.bTextEdit
-            Me.btnPrepocty = New ObneDor.EcoSun.Win.Pu.bButtonImport
+            Me.btnPrepocty = New ObneDor.EcoSun.Win.bButtonImport
             Me.LayoutControlItem5 = New ObneDor.Fw.Win.bLayoutControlItem
             Me.LayoutControlItem16 = New ObneDor.Fw.Win.bLayoutControlItem
             Me.LayoutControlItem17 = New ObneDor.Fw.Win.bLayoutControlItem

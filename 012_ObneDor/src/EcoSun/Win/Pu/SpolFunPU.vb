@@ -60,7 +60,7 @@ Namespace EcoSun.Win.Pu
 
             Dim oParametreObdobiaPreUow As New ParametreObdobiaPreUow(1, Detail.Riadok.Vykaz.ObdobieDo)
 
-            frmPrehlady.UkazPrehladyKarty(1, oParametreObdobiaPreUow, Detail.Definicia.Ucet, Detail.Definicia.HS)
+            frmPrehlady.UkazPrehladyKarty(1, oParametreObdobiaPreUow, Detail.Definicia.Ucet, Detail.Definicia.HS, Nothing, Nothing)
 
             ' A form shown with ShowDialog is not disposed when it closes, so it is disposed here
             ' after the dialog returns.

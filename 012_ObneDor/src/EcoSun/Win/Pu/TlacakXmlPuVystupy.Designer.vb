@@ -28,7 +28,7 @@ Partial Class TlacakXmlPuVystupy
         Me.BCheckedComboBoxEditUcet = New ObneDor.Fw.Win.bCheckedComboBoxEdit()
         Me.BLayoutControlItemUcet = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.BEmptySpaceItem1 = New ObneDor.Fw.Win.bEmptySpaceItem()
-        Me.UPanelVyberObdobia1 = New ObneDor.EcoSun.Win.Pu.uPanelVyberObdobia()
+        Me.UPanelVyberObdobia1 = New ObneDor.EcoSun.Win.uPanelVyberObdobia()
         Me.BLayoutControlItemVyberObdobia = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BLayoutControl1.SuspendLayout()

@@ -5,7 +5,7 @@ Imports ObneDor.Fw.Win
 Imports ObneDor.EcoSun.Data
 Imports ObneDor.Fw.Base
 Imports DevExpress.Data.Filtering
-Imports ObneDor.EcoSun.Win.Pu.uPanelVyberObdobia
+Imports ObneDor.EcoSun.Win.uPanelVyberObdobia
 
 Namespace EcoSun.Win.Pu
 ''' <summary>

@@ -68,8 +68,8 @@ Public Class uPanelGridDphVykaz
 
             Dim oSadzbyQuery = From i In New XPQuery(Of tDphSadzba)(oUow)
             For Each oSadzba In oSadzbyQuery
-                If oSadzba.Uroven = eDphUroven.Uroven0 Then
-                    oSadzba.Uroven = eDphUroven.Uroven1
+                If oSadzba.Uroven = CType(0, eDphUroven) Then
+                    oSadzba.Uroven = eDphUroven.Prvá
                 End If
             Next
             oUow.CommitChanges()
@@ -165,10 +165,9 @@ Public Class uPanelGridDphVykaz
            .EditObject = Vykaz.Saldo,
            .Commit = True,
            .AplikaciaWin = oAplikaciaWin,
-           .EditObject = Vykaz.Saldo,
            .PomocnyObjekt = Vykaz
        }
-        Dim oForm = New Pu.EditSaldo(oParEx)
+        Dim oForm = New EcoSun.Win.EditSaldo(oParEx)
         If oForm.ShowDialog = DialogResult.OK Then
         End If
     End Sub

@@ -152,7 +152,7 @@ Partial Public Class EditDanovePriznanieVykazJU
         End If
         Me.BindXpoDateEdit(Me.BDs13datumPodpis, "S13datumPodpisu") '  datumPodpisu Datum podpisu priznania k dani z príjmov
         ' Daj Dnesný datum vètiny spracovatelov.
-        Dim rok As String = DirectCast(AplikaciaData, SelneRix.Data.AplikaciaDataSelnerix).Rok()
+        Dim rok As String = DirectCast(AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Rok()
         ' An empty signing date is filled with the current local date and time, including the time
         ' of day. A date already set is never overwritten, so reopening the page keeps the first
         ' value.
@@ -163,15 +163,15 @@ Partial Public Class EditDanovePriznanieVykazJU
         Me.BindXpoCheckEdit(Me.BCs13ZiadamBonusPar33a, "S13VyplatitUroky") ' [S13VyplatitUroky]
         Me.BindXpoCheckEdit(Me.BChs13ziadamPreplatok, "S13VratitPreplatok") ' [S13VratitPreplatok]
         ' 6=ZIADAM UCET 7=Pošta 8=SITO - odteraz sú hodnoty 1-3
-        If EditObjectDP.S13sposobPlatby = SelneRix.Data.eDpfoSposobPlatby.Ucet Then
+        If EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Ucet Then
             BChs13ziadamUcet.Checked = True
             BChs13ziadamPoukazkou.Checked = False
             BCs13ZiadamUcetZahranicny.Checked = False
-        ElseIf EditObjectDP.S13sposobPlatby = SelneRix.Data.eDpfoSposobPlatby.Poukazkou Then
+        ElseIf EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Poukazkou Then
             BChs13ziadamUcet.Checked = False
             BChs13ziadamPoukazkou.Checked = True
             BCs13ZiadamUcetZahranicny.Checked = False
-        ElseIf EditObjectDP.S13sposobPlatby = SelneRix.Data.eDpfoSposobPlatby.UcetZahranicny Then
+        ElseIf EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.UcetZahranicny Then
             BChs13ziadamUcet.Checked = False
             BChs13ziadamPoukazkou.Checked = False
             BCs13ZiadamUcetZahranicny.Checked = True

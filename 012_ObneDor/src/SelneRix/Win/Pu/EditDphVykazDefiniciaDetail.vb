@@ -33,13 +33,13 @@ Public Class EditDphVykazDefiniciaDetail
 	Private Sub InitProperties()
 
 		' The parent row is linked before binding so EnableDisable can read its flag.
-		If CType(EditObject, Data.tDphDefiniciaVykazDetail).DphVykazDefiniciaRiadok Is Nothing Then
-			CType(EditObject, Data.tDphDefiniciaVykazDetail).DphVykazDefiniciaRiadok = CType(ParentObject, Data.tDphDefiniciaVykazRiadok)
+		If CType(EditObject, ObneDor.EcoSun.Data.tDphDefiniciaVykazDetail).DphVykazDefiniciaRiadok Is Nothing Then
+			CType(EditObject, ObneDor.EcoSun.Data.tDphDefiniciaVykazDetail).DphVykazDefiniciaRiadok = CType(ParentObject, ObneDor.EcoSun.Data.tDphDefiniciaVykazRiadok)
 		End If
 
-		BindXpoLookup(BLookUpEditPlnenie, "Kod", New XPCollectionSun(EditUnitOfWork, GetType(Data.tDphPlnenie)), "DphPlnenie!", New String() {"Kod", "Popis"})
-		BindImageComboBoxEditEnum(BLookUpEditDPHcast, GetType(Data.eDphCast), "DphCast", False)
-		BindImageComboBoxEditEnum(BLookUpEditFunkcia, GetType(Data.eFunkcia), "Funkcia", False)
+		BindXpoLookup(BLookUpEditPlnenie, "Kod", New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tDphPlnenie)), "DphPlnenie!", New String() {"Kod", "Popis"})
+		BindImageComboBoxEditEnum(BLookUpEditDPHcast, GetType(ObneDor.EcoSun.Data.eDphCast), "DphCast", False)
+		BindImageComboBoxEditEnum(BLookUpEditFunkcia, GetType(ObneDor.EcoSun.Data.eFunkcia), "Funkcia", False)
 		BindXpoCheckEdit(BCheckEditDobropis, "Dobropis")
 
 		BindXpoTextEdit(BTextEditRiadok, "Riadok")
@@ -76,7 +76,7 @@ Public Class EditDphVykazDefiniciaDetail
 
 		' This needs the parent row to be set, which InitProperties does; the parameterless
 		' constructor skips it.
-		Dim nemame As Boolean = CType(EditObject, Data.tDphDefiniciaVykazDetail).DphVykazDefiniciaRiadok.NOodpocitanyOdDP
+		Dim nemame As Boolean = CType(EditObject, ObneDor.EcoSun.Data.tDphDefiniciaVykazDetail).DphVykazDefiniciaRiadok.NOodpocitanyOdDP
 		layMaxDoRiadku.ContentVisible = nemame
 		layPredchVykaz.ContentVisible = nemame
 	End Sub

@@ -32,14 +32,14 @@ Public Class EditPredkontaciaHB
 
         ' The JU licence switches the template list to tPredkontaciaJU, which shows no account
         ' column.
-        If (CType(AplikaciaData, SelneRix.Data.AplikaciaDataSelnerix).Licencie.AppJU) Then
-            BindXpoLookupView(BLookUpEditPredkontaciaPU, "Kod", GetView(Of SelneRix.Data.tPredkontaciaJU)(Nothing, Nothing), "PredkontaciaJU!",
+        If (CType(AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Licencie.AppJU) Then
+            BindXpoLookupView(BLookUpEditPredkontaciaPU, "Kod", GetView(Of ObneDor.EcoSun.Data.tPredkontaciaJU)(Nothing, Nothing), "PredkontaciaJU!",
                               New String() {"Kod", "Nazov"}, 0)
         Else
-            BindXpoLookupView(BLookUpEditPredkontaciaPU, "Kod", GetView(Of SelneRix.Data.tPredkontaciaPU)(Nothing, Nothing), "PredkontaciaPU!",
+            BindXpoLookupView(BLookUpEditPredkontaciaPU, "Kod", GetView(Of ObneDor.EcoSun.Data.tPredkontaciaPU)(Nothing, Nothing), "PredkontaciaPU!",
                               New String() {"Kod", "Nazov", "Ucet.Ucet"}, 0)
         End If
-        BindXpoLookupView(BLookUpEditPreBanku, "Kod", GetView(Of SelneRix.Data.tBankovyUstav)(Nothing, Nothing), "PreBanku!",
+        BindXpoLookupView(BLookUpEditPreBanku, "Kod", GetView(Of ObneDor.EcoSun.Data.tBankovyUstav)(Nothing, Nothing), "PreBanku!",
                           New String() {"Kod", "Nazov"}, 0)
 
         BindXpoCheckEdit(BCheckEditZlucitPolozky, "ZlucitPolozky")
@@ -50,7 +50,7 @@ Public Class EditPredkontaciaHB
         BindXpoTextEdit(BTextEdiVlastnyIBAN, "VlastnyIBAN")
         BindXpoTextEdit(BTextEditProtiIBAN, "ProtiIBAN")
 
-        BindImageComboBoxEditEnum(BImageComboBoxKreditDebet, GetType(SelneRix.Data.eHBPredkontKreditDebet), "KreditDebet", False)
+        BindImageComboBoxEditEnum(BImageComboBoxKreditDebet, GetType(ObneDor.EcoSun.Data.eHBPredkontKreditDebet), "KreditDebet", False)
 
         InitPanels()
 

@@ -64,7 +64,7 @@ Partial Class EditUctZavRiadok
         Dim SerializableAppearanceObject32 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.BCalcEditBrutto = New ObneDor.Fw.Win.bCalcEdit()
-        Me.UPanelGridDetaily = New ObneDor.SelneRix.Win.Pu.uPanelGridUctZavDetail()
+        Me.UPanelGridDetaily = New ObneDor.EcoSun.Win.Pu.uPanelGridUctZavDetail()
         Me.BTextEditPopis = New ObneDor.Fw.Win.bTextEdit()
         Me.BTextEditCisloRiadku = New ObneDor.Fw.Win.bTextEdit()
         Me.BCalcEditKorekcia = New ObneDor.Fw.Win.bCalcEdit()

@@ -12,7 +12,7 @@ Public Class ExportToXmlDanovePriznanieJU
     ''' Set by RozhodniAkyXml from sourceObject. DanovePriznanie2Xml2020 reads every value from this
     ''' field, so it has to be set before that method runs.
     ''' </summary>
-    Public lDP As ObneDor.SelneRix.Data.tDanovePriznanieVykazJU
+    Public lDP As ObneDor.EcoSun.Data.tDanovePriznanieVykazJU
     Dim tempUserDirectory As String
 
     ''' <summary>
@@ -62,12 +62,12 @@ Public Class ExportToXmlDanovePriznanieJU
         If Me.ChybaPriTvorbeXML < 0 Then Exit Sub
         ' CType on a reference type throws InvalidCastException if AplikaciaData is not an
         ' AplikaciaDataSelnerix. The failure then happens before any element is written.
-        Dim lN As ObneDor.SelneRix.Data.NastaveniaSelneRix = CType(MyBase.uow.AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia
+        Dim lN As ObneDor.EcoSun.Data.NastaveniaEcoSun = CType(MyBase.uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia
         ' This chain is read before the first element is set, so a missing Global or
         ' VlastnaOrganizacia throws before anything is written. Only the final DanovyUrad may be
         ' Nothing; that case is handled when the path is chosen.
-        Dim lDU As ObneDor.SelneRix.Data.tDanovyUrad = lN.Global.VlastnaOrganizacia.DanovyUrad
-        Dim lVO As ObneDor.SelneRix.Data.tOrganizacia = lN.Global.VlastnaOrganizacia
+        Dim lDU As ObneDor.EcoSun.Data.tDanovyUrad = lN.Global.VlastnaOrganizacia.DanovyUrad
+        Dim lVO As ObneDor.EcoSun.Data.tOrganizacia = lN.Global.VlastnaOrganizacia
 
         Dim lIco As String = lVO.ICDPH
         Dim lR35closureDateStr As String = String.Empty
@@ -82,9 +82,9 @@ Public Class ExportToXmlDanovePriznanieJU
         ' Exactly one of rdp, odp and ddp gets "1" when DruhDanovehoPriznania is Riadne, Opravne
         ' or Dodatocne. Any other value writes "0" to all three. The three lines are independent,
         ' so their order does not matter.
-        Call Me.lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "rdp", If(lDP.DruhDanovehoPriznania = ObneDor.SelneRix.Data.eDpfoDruhPriznania.Riadne, "1", "0"))
-        Call Me.lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "odp", If(lDP.DruhDanovehoPriznania = ObneDor.SelneRix.Data.eDpfoDruhPriznania.Opravne, "1", "0"))
-        Call Me.lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "ddp", If(lDP.DruhDanovehoPriznania = ObneDor.SelneRix.Data.eDpfoDruhPriznania.Dodatocne, "1", "0"))
+        Call Me.lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "rdp", If(lDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.Riadne, "1", "0"))
+        Call Me.lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "odp", If(lDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.Opravne, "1", "0"))
+        Call Me.lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "ddp", If(lDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.Dodatocne, "1", "0"))
         ' The rok element always carries the real RokPriznania, even when the template fell back
         ' to dpfob2025. A 2022 return is filled into the 2025 layout with rok "2022", and its file
         ' is named DPFOB_2025.xml.
@@ -693,9 +693,9 @@ Public Class ExportToXmlDanovePriznanieJU
 
         ' As with the return type, at most one of poukazka, ucet and ucetZahranicie is "1", chosen
         ' by S13sposobPlatby. A value outside these three writes "0" to all of them.
-        Call Me.lXml.SetElementValueByParentPath("//telo/danovyPreplatokBonus/sposobPlatby", "sposobPlatby", 0, 0, "poukazka", If(lDP.S13sposobPlatby = ObneDor.SelneRix.Data.eDpfoSposobPlatby.Poukazka, "1", "0"))
-        Call Me.lXml.SetElementValueByParentPath("//telo/danovyPreplatokBonus/sposobPlatby", "sposobPlatby", 0, 0, "ucet", If(lDP.S13sposobPlatby = ObneDor.SelneRix.Data.eDpfoSposobPlatby.Ucet, "1", "0"))
-        Call Me.lXml.SetElementValueByParentPath("//telo/danovyPreplatokBonus/sposobPlatby", "sposobPlatby", 0, 0, "ucetZahranicie", If(lDP.S13sposobPlatby = ObneDor.SelneRix.Data.eDpfoSposobPlatby.UcetZahranicie, "1", "0"))
+        Call Me.lXml.SetElementValueByParentPath("//telo/danovyPreplatokBonus/sposobPlatby", "sposobPlatby", 0, 0, "poukazka", If(lDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Poukazka, "1", "0"))
+        Call Me.lXml.SetElementValueByParentPath("//telo/danovyPreplatokBonus/sposobPlatby", "sposobPlatby", 0, 0, "ucet", If(lDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Ucet, "1", "0"))
+        Call Me.lXml.SetElementValueByParentPath("//telo/danovyPreplatokBonus/sposobPlatby", "sposobPlatby", 0, 0, "ucetZahranicie", If(lDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.UcetZahranicie, "1", "0"))
 
         Call Me.lXml.SetElementValueByParentPath("//telo/danovyPreplatokBonus/bankovyUcet", "bankovyUcet", 0, 0, "IBAN", lDP.S13platbaIBAN)
 

@@ -22,7 +22,7 @@ Partial Class GridBankovyDoklad
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridBankovyDoklad))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridBankovyDoklad = New ObneDor.SelneRix.Win.Pu.uPanelGridBankovyDoklad()
+        Me.UPanelGridBankovyDoklad = New ObneDor.EcoSun.Win.Pu.uPanelGridBankovyDoklad()
         Me.UPanelGridBanPol = New ObneDor.SelneRix.Win.Pu.uPanelGridBankovyDokladPol()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()
@@ -201,7 +201,7 @@ Partial Class GridBankovyDoklad
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents UPanelGridBanPol As ObneDor.SelneRix.Win.Pu.uPanelGridBankovyDokladPol
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents UPanelGridBankovyDoklad As ObneDor.SelneRix.Win.Pu.uPanelGridBankovyDoklad
+    Friend WithEvents UPanelGridBankovyDoklad As ObneDor.EcoSun.Win.Pu.uPanelGridBankovyDoklad
     Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents SplitterItem1 As ObneDor.Fw.Win.bSplitterItem
 End Class

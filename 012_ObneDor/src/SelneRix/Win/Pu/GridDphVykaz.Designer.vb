@@ -24,7 +24,7 @@ Partial Class GridDphVykaz
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridDphVykaz))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.UPanelGridRiadky = New ObneDor.Fw.Win.uPanelGrid()
-        Me.UPanelGridVykaz = New ObneDor.SelneRix.Win.Pu.uPanelGridDphVykaz()
+        Me.UPanelGridVykaz = New ObneDor.EcoSun.Win.Pu.uPanelGridDphVykaz()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.SplitterItem1 = New ObneDor.Fw.Win.bSplitterItem()
         Me.LayRiadkyDanovehoPriznania = New ObneDor.Fw.Win.bLayoutControlGroup()
@@ -211,7 +211,7 @@ Partial Class GridDphVykaz
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents UPanelGridRiadky As ObneDor.Fw.Win.uPanelGrid
-    Friend WithEvents UPanelGridVykaz As ObneDor.SelneRix.Win.Pu.uPanelGridDphVykaz
+    Friend WithEvents UPanelGridVykaz As ObneDor.EcoSun.Win.Pu.uPanelGridDphVykaz
     Friend WithEvents SplitterItem1 As ObneDor.Fw.Win.bSplitterItem
     Friend WithEvents LayRiadkyDanovehoPriznania As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem

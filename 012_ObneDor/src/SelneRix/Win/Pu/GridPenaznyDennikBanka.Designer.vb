@@ -29,7 +29,7 @@ Partial Class GridPenaznyDennikBanka
         Me.TabPageKontacie = New ObneDor.Fw.Win.bXtraTabPage()
         Me.TabPagePoznamka = New ObneDor.Fw.Win.bXtraTabPage()
         Me.tabPrilohy = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.UPanelGridPokDok = New ObneDor.SelneRix.Win.Pu.uPanelGridPenaznyDennikDoklad()
+        Me.UPanelGridPokDok = New ObneDor.EcoSun.Win.Pu.uPanelGridPenaznyDennikDoklad()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItem3 = New ObneDor.Fw.Win.bLayoutControlItem()

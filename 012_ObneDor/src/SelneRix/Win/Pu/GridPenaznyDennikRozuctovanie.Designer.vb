@@ -24,7 +24,7 @@ Partial Class GridPenaznyDennikRozuctovanie
      Me.components = New System.ComponentModel.Container()
      Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridPenaznyDennikRozuctovanie))
      Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-     Me.UPanelGridPokDok = New ObneDor.SelneRix.Win.Pu.uPanelGridPenaznyDennik()
+     Me.UPanelGridPokDok = New ObneDor.EcoSun.Win.uPanelGridPenaznyDennik()
      Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
      Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
      CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -133,7 +133,7 @@ Partial Class GridPenaznyDennikRozuctovanie
   End Sub
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
-    Public WithEvents UPanelGridPokDok As ObneDor.SelneRix.Win.Pu.uPanelGridPenaznyDennik
+    Public WithEvents UPanelGridPokDok As ObneDor.EcoSun.Win.uPanelGridPenaznyDennik
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
 End Class
 End Namespace

@@ -18,7 +18,7 @@ Public Class GridPenaznyDennikRozuctovanie : Inherits bXtraFormSelneRix
   Private Sub GridPokDok_Load(sender As Object, e As EventArgs) Handles Me.Load
     UrobNadpisRot("Peňažný denník rozúčtovanie", True)
     ' Each load creates its own unit of work, and the split-entry collection is read through it.
-    Dim uow = New ObneDor.SelneRix.Data.UnitOfWorkSelneRix(AplikaciaData)
+    Dim uow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(AplikaciaData)
     PDCol = UPanelGridPokDok.DajRozuctovanieCollection(uow)
     ' Browse mode and the postfix are set before InitAsParent runs.
     UPanelGridPokDok.jePrezeraciMod = True

@@ -6,7 +6,7 @@ Imports System.Data.SqlClient
 
 Namespace EcoSun.Win.Pu
 Partial Public Class ImportWinPU2
-    Inherits ObneDor.SelneRix.Win.Pu.ImportWinVfp
+    Inherits ObneDor.EcoSun.Win.ImportWinVfp
 
     ''' <summary>
     ''' WithEvents lets methods attach to these controls through Handles clauses. Assigning a new

@@ -22,7 +22,7 @@ Public Class TlacakPuVystupy
         ' tempDirectory and Uow are set only in the parameterised constructor. The parameterless
         ' one leaves them unset.
         Me.tempDirectory = AplikaciaData.Cesty.DefaultDir(Fw.Base.Cesty.eTypDefault.AplikacnaData, Fw.Base.EnumDefDir.Temp)
-        Me.Uow = New SelneRix.Data.UnitOfWorkSelneRix(oAplikaciaWin.AplikaciaData)
+        Me.Uow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
     End Sub
 
 #End Region
@@ -37,20 +37,20 @@ Public Class TlacakPuVystupy
         ' ParentIndex. These case groupings must stay in step with PoShowGroup, or the cast fails.
         Select Case Me.oTlacakTree.ParentIndex
             Case 319, 325, 3192
-                Dim r As Data.tDphVykaz = Me.BGridLookUpEditXnoVykaz.EditValue
+                Dim r As ObneDor.EcoSun.Data.tDphVykaz = Me.BGridLookUpEditXnoVykaz.EditValue
                 ' The recalculation check runs before MyBase.Tlac, so nothing is prepared when the
                 ' record still needs recalculating.
                 If JePotrebnyPrepocet(r.PotrebnyPrepocet) Then Return False
             Case 320, 3202
-                Dim r As Data.tKontrolnyVykaz = Me.BGridLookUpEditXnoVykaz.EditValue
+                Dim r As ObneDor.EcoSun.Data.tKontrolnyVykaz = Me.BGridLookUpEditXnoVykaz.EditValue
                 ' For 320 and 3202 the recalculation flag is read from the linked VykazDPH, not
                 ' from the selected record itself.
                 If JePotrebnyPrepocet(r.VykazDPH.PotrebnyPrepocet) Then Return False
             Case 321
-                Dim r As Data.tSuhrnnyVykaz = Me.BGridLookUpEditXnoVykaz.EditValue
+                Dim r As ObneDor.EcoSun.Data.tSuhrnnyVykaz = Me.BGridLookUpEditXnoVykaz.EditValue
                 If JePotrebnyPrepocet(r.PotrebnyPrepocet) Then Return False
             Case 322, 324
-                Dim r As Data.tOssVykaz = Me.BGridLookUpEditXnoVykaz.EditValue
+                Dim r As ObneDor.EcoSun.Data.tOssVykaz = Me.BGridLookUpEditXnoVykaz.EditValue
                 If JePotrebnyPrepocet(r.PotrebnyPrepocet) Then Return False
             Case 323
         End Select
@@ -75,15 +75,15 @@ Public Class TlacakPuVystupy
                         Me.PripravReport("RPT_PU_PrehladDokladovDPH_od1-7-2025", Me.oTlacakTree.NodeNazov)
                     End If
                 Case 320, 3202
-                    Dim lKontrolnyVykaz As Data.tKontrolnyVykaz = Me.BGridLookUpEditXnoVykaz.EditValue
+                    Dim lKontrolnyVykaz As ObneDor.EcoSun.Data.tKontrolnyVykaz = Me.BGridLookUpEditXnoVykaz.EditValue
                     ' Parameter1 carries the quarter for quarterly payers and the month for
                     ' monthly payers, and Parameter2 the year. For example, a quarterly record
                     ' with Kvartal 2 gives Parameter1 "2". For any other TypObdobia, Parameter1 is
                     ' left as it was.
                     If lKontrolnyVykaz IsNot Nothing Then
-                        If lKontrolnyVykaz.TypObdobia = Data.eKontrolnyPlatca.Štvrtročný Then
+                        If lKontrolnyVykaz.TypObdobia = ObneDor.EcoSun.Data.eKontrolnyPlatca.Štvrtročný Then
                             Me.parentTlacakParam.objtParametreReport.Parameter1 = lKontrolnyVykaz.Kvartal.ToString
-                        ElseIf lKontrolnyVykaz.TypObdobia = Data.eKontrolnyPlatca.Mesačny Then
+                        ElseIf lKontrolnyVykaz.TypObdobia = ObneDor.EcoSun.Data.eKontrolnyPlatca.Mesačny Then
                             Me.parentTlacakParam.objtParametreReport.Parameter1 = lKontrolnyVykaz.Mesiac.ToString
                         End If
                         Me.parentTlacakParam.objtParametreReport.Parameter2 = lKontrolnyVykaz.Rok.ToString
@@ -151,10 +151,10 @@ Public Class TlacakPuVystupy
         PripravMainKolekciu = True
         Select Case Me.oTlacakTree.ParentIndex
             Case 319, 3192
-                Me.TypCollection = GetType(Data.tTlacakDph)
+                Me.TypCollection = GetType(ObneDor.EcoSun.Data.tTlacakDph)
                 ' tuto kolekciu nebudem napajat z DB, ale naplnim ju priamo v tomto tvare
-                Dim lvypocetDph As New Data.VypocetTlacakDph(Me.Uow)
-                Dim lvypocetcol As New Collections.Generic.List(Of Data.eSkupinaVykazuDPH)
+                Dim lvypocetDph As New ObneDor.EcoSun.Data.VypocetTlacakDph(Me.Uow)
+                Dim lvypocetcol As New Collections.Generic.List(Of ObneDor.EcoSun.Data.eSkupinaVykazuDPH)
                 lvypocetcol = Me.DajZoznamSkupin
                 lvypocetDph.VypocetPrehladuDokladovDPH(Me.BGridLookUpEditXnoVykaz.EditValue, lvypocetcol)
                 MyBase.MainCollection = lvypocetDph.prehladDokladovCollection
@@ -163,16 +163,16 @@ Public Class TlacakPuVystupy
                 Me.parentTlacakParam.objtParametreReport.Parameter1 = Me.BCheckEditDoplnUdaje.Checked
 
             Case 325 'Výkaz DPH
-                Me.TypCollection = GetType(Data.tDphVykazRiadok)
+                Me.TypCollection = GetType(ObneDor.EcoSun.Data.tDphVykazRiadok)
                 ' tuto kolekciu nebudem napajat z DB, ale naplnim ju priamo v tomto tvare
-                Dim lvypocetDph As New Data.VypocetTlacakDph(Me.Uow)
+                Dim lvypocetDph As New ObneDor.EcoSun.Data.VypocetTlacakDph(Me.Uow)
                 Dim lvypocetcol As Collections.Generic.List(Of String) = Me.DajZoznamRiadkov
                 lvypocetDph.RiadkyPrehladuDokladovDPH(Me.BGridLookUpEditXnoVykaz.EditValue, lvypocetcol)
                 MyBase.MainCollection = lvypocetDph.prehladDokladovCollection
             Case 320, 3202 'Kontrolny výkaz
-                Me.TypCollection = GetType(Data.tTlacakKontrolnyVykaz)
+                Me.TypCollection = GetType(ObneDor.EcoSun.Data.tTlacakKontrolnyVykaz)
                 ' tuto kolekciu nebudem napajat z DB, ale naplnim ju priamo v tomto tvare
-                Dim lvypocetDph As New Data.VypocetTlacakDph(Me.Uow)
+                Dim lvypocetDph As New ObneDor.EcoSun.Data.VypocetTlacakDph(Me.Uow)
                 Dim lvypocetcol As New Collections.Generic.List(Of String)
                 lvypocetcol = Me.DajZoznamRiadkov
                 ' 320 and 3202 fill the same collection type through different calculations. Any
@@ -207,7 +207,7 @@ Public Class TlacakPuVystupy
                     MainCollection.Sorting.Add(New DevExpress.Xpo.SortProperty(String.Format("{0}.{1}", "DphSadzba", "Percento"), DevExpress.Xpo.DB.SortingDirection.Ascending))
                 End If
             Case 321 'Suhrny výkaz
-                Me.TypCollection = GetType(Data.tSuhrnnyVykazRiadok)
+                Me.TypCollection = GetType(ObneDor.EcoSun.Data.tSuhrnnyVykazRiadok)
                 ' This collection is not loaded from a query. It is filled below by adding objects
                 ' one by one from the same Uow.
                 Me.MainCollection = New Fw.Data.XPCollectionSunDisplay(Me.Uow, Me.TypCollection, False)
@@ -216,7 +216,7 @@ Public Class TlacakPuVystupy
                 lvypocetcol = Me.DajZoznamRiadkov
                 VypocetPrehladuDokladovPreSuhrnnyVykaz(Me.BGridLookUpEditXnoVykaz.EditValue, lvypocetcol)
             Case 322, 324 'Oss výkaz
-                Me.TypCollection = GetType(Data.tOssVykazRiadok)
+                Me.TypCollection = GetType(ObneDor.EcoSun.Data.tOssVykazRiadok)
                 Me.MainCollection = New Fw.Data.XPCollectionSunDisplay(Me.Uow, Me.TypCollection, False)
 
                 Dim lvypocetcol As New Collections.Generic.List(Of String)
@@ -230,13 +230,13 @@ Public Class TlacakPuVystupy
     End Function
 
 
-    Public Sub VypocetPrehladuDokladovPreKontrolnyVykaz(lVykaz As Data.tKontrolnyVykaz, lZoznamRiadkov As Collections.Generic.List(Of String))
-        Dim kvToDelete = (From vr In (New DevExpress.Xpo.XPQuery(Of Data.tDph)(Me.Uow))
+    Public Sub VypocetPrehladuDokladovPreKontrolnyVykaz(lVykaz As ObneDor.EcoSun.Data.tKontrolnyVykaz, lZoznamRiadkov As Collections.Generic.List(Of String))
+        Dim kvToDelete = (From vr In (New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tDph)(Me.Uow))
                           Where vr.KontrolnyVykazDetail.Riadok.Vykaz.Oid = lVykaz.Oid AndAlso lZoznamRiadkov.Contains(vr.KontrolnyVykazDetail.Riadok.Definicia.Riadok)
                           Order By vr.CisloDokladu
                           Select New With {vr.CisloDokladu, vr.Oid, .RiadokKV = vr.KontrolnyVykazDetail.Riadok.Definicia.Riadok}).ToList
         For Each vr In kvToDelete
-            Dim lKM As Data.tDph = Me.Uow.FindObject(Of Data.tDph)(DevExpress.Data.Filtering.CriteriaOperator.Parse("Oid = ?", vr.Oid))
+            Dim lKM As ObneDor.EcoSun.Data.tDph = Me.Uow.FindObject(Of ObneDor.EcoSun.Data.tDph)(DevExpress.Data.Filtering.CriteriaOperator.Parse("Oid = ?", vr.Oid))
             MainCollection.Add(lKM)
         Next
 
@@ -246,13 +246,13 @@ Public Class TlacakPuVystupy
     ''' Only Oid is projected in the query. Each object is then loaded by Oid in this Uow and added
     ''' in KodStatu order. An empty lZoznamRiadkov matches nothing, so the collection stays empty.
     ''' </summary>
-    Public Sub VypocetPrehladuDokladovPreSuhrnnyVykaz(lVykaz As Data.tSuhrnnyVykaz, lZoznamRiadkov As Collections.Generic.List(Of String))
-        Dim kvToDelete = (From vr In (New DevExpress.Xpo.XPQuery(Of Data.tSuhrnnyVykazRiadok)(Me.Uow))
+    Public Sub VypocetPrehladuDokladovPreSuhrnnyVykaz(lVykaz As ObneDor.EcoSun.Data.tSuhrnnyVykaz, lZoznamRiadkov As Collections.Generic.List(Of String))
+        Dim kvToDelete = (From vr In (New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tSuhrnnyVykazRiadok)(Me.Uow))
                           Where vr.Vykaz.Oid = lVykaz.Oid AndAlso lZoznamRiadkov.Contains(vr.Kod)
                           Order By vr.KodStatu
                           Select New With {vr.KodStatu, vr.Oid, vr.Kod}).ToList
         For Each vr In kvToDelete
-            Dim lKM As Data.tSuhrnnyVykazRiadok = Me.Uow.FindObject(Of Data.tSuhrnnyVykazRiadok)(DevExpress.Data.Filtering.CriteriaOperator.Parse("Oid = ?", vr.Oid))
+            Dim lKM As ObneDor.EcoSun.Data.tSuhrnnyVykazRiadok = Me.Uow.FindObject(Of ObneDor.EcoSun.Data.tSuhrnnyVykazRiadok)(DevExpress.Data.Filtering.CriteriaOperator.Parse("Oid = ?", vr.Oid))
             MainCollection.Add(lKM)
         Next
 
@@ -262,13 +262,13 @@ Public Class TlacakPuVystupy
     ''' Works like the summary variant, but for OSS rows. Codes in lZoznamRiadkov are the country
     ''' codes listed in the combo for 322 and 324.
     ''' </summary>
-    Public Sub VypocetPrehladuDokladovPreOssVykaz(lVykaz As Data.tOssVykaz, lZoznamRiadkov As Collections.Generic.List(Of String))
-        Dim kvToDelete = (From vr In (New DevExpress.Xpo.XPQuery(Of Data.tOssVykazRiadok)(Me.Uow))
+    Public Sub VypocetPrehladuDokladovPreOssVykaz(lVykaz As ObneDor.EcoSun.Data.tOssVykaz, lZoznamRiadkov As Collections.Generic.List(Of String))
+        Dim kvToDelete = (From vr In (New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tOssVykazRiadok)(Me.Uow))
                           Where vr.Vykaz.Oid = lVykaz.Oid AndAlso lZoznamRiadkov.Contains(vr.Kod)
                           Order By vr.KodStatu
                           Select New With {vr.KodStatu, vr.Oid, vr.Kod}).ToList
         For Each vr In kvToDelete
-            Dim lKM As Data.tOssVykazRiadok = Me.Uow.FindObject(Of Data.tOssVykazRiadok)(DevExpress.Data.Filtering.CriteriaOperator.Parse("Oid = ?", vr.Oid))
+            Dim lKM As ObneDor.EcoSun.Data.tOssVykazRiadok = Me.Uow.FindObject(Of ObneDor.EcoSun.Data.tOssVykazRiadok)(DevExpress.Data.Filtering.CriteriaOperator.Parse("Oid = ?", vr.Oid))
             MainCollection.Add(lKM)
         Next
 
@@ -281,10 +281,10 @@ Public Class TlacakPuVystupy
     End Function
 
 
-    Private Function DajZoznamSkupin() As Collections.Generic.List(Of Data.eSkupinaVykazuDPH)
+    Private Function DajZoznamSkupin() As Collections.Generic.List(Of ObneDor.EcoSun.Data.eSkupinaVykazuDPH)
         '-1 - všetky riadky
         '0 - zatiaľ žiadna skupina
-        Dim lZoznam As New Collections.Generic.List(Of Data.eSkupinaVykazuDPH)
+        Dim lZoznam As New Collections.Generic.List(Of ObneDor.EcoSun.Data.eSkupinaVykazuDPH)
         Dim lstr As String
         For Each lSkupina In Me.BCheckedComboBoxEditRiadkyPrehladu.Properties.Items
             ' Same rule as in DajZoznamRiadkov: checked items, or every item when none is checked.
@@ -295,8 +295,8 @@ Public Class TlacakPuVystupy
                     ' The combo holds enum descriptions, and they are mapped back to
                     ' eSkupinaVykazuDPH here. This only works while each description is unique and
                     ' matches what GetEnumDescription produced when the combo was filled.
-                    Dim listSkupina As Dictionary(Of String, [Enum]) = Fw.Data.EnumHelper.GetListFromEnumByDescription(GetType(Data.eSkupinaVykazuDPH))
-                    lZoznam.Add(CType(listSkupina.Item(lstr), Data.eSkupinaVykazuDPH))
+                    Dim listSkupina As Dictionary(Of String, [Enum]) = Fw.Data.EnumHelper.GetListFromEnumByDescription(GetType(ObneDor.EcoSun.Data.eSkupinaVykazuDPH))
+                    lZoznam.Add(CType(listSkupina.Item(lstr), ObneDor.EcoSun.Data.eSkupinaVykazuDPH))
                 End If
             End If
         Next
@@ -346,7 +346,7 @@ Public Class TlacakPuVystupy
         ' A new Uow is created on every show. The lookup source, the preselected record and all
         ' later queries and collections belong to this session, so they must not be mixed with
         ' objects from an earlier one.
-        Me.Uow = New SelneRix.Data.UnitOfWorkSelneRix(oAplikaciaWin.AplikaciaData)
+        Me.Uow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
         Select Case Me.oTlacakTree.ParentIndex
             Case 319, 325, 3192
                 Me.BLayoutControlItemVykaz.Text = "Výber DPH výkazu"
@@ -369,56 +369,56 @@ Public Class TlacakPuVystupy
         Dim pZdrojDat As Fw.Data.XPServerCollectionSourceSun = Nothing
         Select Case Me.oTlacakTree.ParentIndex
             Case 319, 325, 3192
-                pZdrojDat = New Fw.Data.XPServerCollectionSourceSun(Me.Uow, GetType(Data.tDphVykaz), filterCriteria, False)
+                pZdrojDat = New Fw.Data.XPServerCollectionSourceSun(Me.Uow, GetType(ObneDor.EcoSun.Data.tDphVykaz), filterCriteria, False)
                 Fw.Win.SpolFun.BindXpoGridLookup(Me.BGridLookUpEditXnoVykaz, "Popis", pZdrojDat, String.Empty, New String() {"Popis", "Rok", "DanovaPovinnost"})
 
                 ' The record is preselected from the calling panel. The first selected row is
                 ' used, or the focused row when nothing is selected.
                 If Me.oTlacakParametreSelneRix.Panel IsNot Nothing Then
-                    Dim lVykaz As Data.tDphVykaz
+                    Dim lVykaz As ObneDor.EcoSun.Data.tDphVykaz
                     If Me.oTlacakParametreSelneRix.Panel.GridView.GetSelectedRows.Count = 0 Then
-                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.FocusedRowHandle), Data.tDphVykaz)
+                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.FocusedRowHandle), ObneDor.EcoSun.Data.tDphVykaz)
                     Else
-                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.GetSelectedRows(0)), Data.tDphVykaz)
+                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.GetSelectedRows(0)), ObneDor.EcoSun.Data.tDphVykaz)
                     End If
                     Me.BGridLookUpEditXnoVykaz.EditValue = lVykaz
                 End If
             Case 320, 3202
-                pZdrojDat = New Fw.Data.XPServerCollectionSourceSun(Me.Uow, GetType(Data.tKontrolnyVykaz), filterCriteria, False)
+                pZdrojDat = New Fw.Data.XPServerCollectionSourceSun(Me.Uow, GetType(ObneDor.EcoSun.Data.tKontrolnyVykaz), filterCriteria, False)
                 Fw.Win.SpolFun.BindXpoGridLookup(Me.BGridLookUpEditXnoVykaz, "Popis", pZdrojDat, String.Empty, New String() {"Popis", "Rok"})
 
                 If Me.oTlacakParametreSelneRix.Panel IsNot Nothing Then
-                    Dim lVykaz As Data.tKontrolnyVykaz
+                    Dim lVykaz As ObneDor.EcoSun.Data.tKontrolnyVykaz
                     If Me.oTlacakParametreSelneRix.Panel.GridView.GetSelectedRows.Count = 0 Then
-                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.FocusedRowHandle), Data.tKontrolnyVykaz)
+                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.FocusedRowHandle), ObneDor.EcoSun.Data.tKontrolnyVykaz)
                     Else
-                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.GetSelectedRows(0)), Data.tKontrolnyVykaz)
+                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.GetSelectedRows(0)), ObneDor.EcoSun.Data.tKontrolnyVykaz)
                     End If
                     Me.BGridLookUpEditXnoVykaz.EditValue = lVykaz
                 End If
             Case 321
-                pZdrojDat = New Fw.Data.XPServerCollectionSourceSun(Me.Uow, GetType(Data.tSuhrnnyVykaz), filterCriteria, False)
+                pZdrojDat = New Fw.Data.XPServerCollectionSourceSun(Me.Uow, GetType(ObneDor.EcoSun.Data.tSuhrnnyVykaz), filterCriteria, False)
                 Fw.Win.SpolFun.BindXpoGridLookup(Me.BGridLookUpEditXnoVykaz, "Popis", pZdrojDat, String.Empty, New String() {"Popis", "Rok"})
 
                 If Me.oTlacakParametreSelneRix.Panel IsNot Nothing Then
-                    Dim lVykaz As Data.tSuhrnnyVykaz
+                    Dim lVykaz As ObneDor.EcoSun.Data.tSuhrnnyVykaz
                     If Me.oTlacakParametreSelneRix.Panel.GridView.GetSelectedRows.Count = 0 Then
-                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.FocusedRowHandle), Data.tSuhrnnyVykaz)
+                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.FocusedRowHandle), ObneDor.EcoSun.Data.tSuhrnnyVykaz)
                     Else
-                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.GetSelectedRows(0)), Data.tSuhrnnyVykaz)
+                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.GetSelectedRows(0)), ObneDor.EcoSun.Data.tSuhrnnyVykaz)
                     End If
                     Me.BGridLookUpEditXnoVykaz.EditValue = lVykaz
                 End If
             Case 322, 324
-                pZdrojDat = New Fw.Data.XPServerCollectionSourceSun(Me.Uow, GetType(Data.tOssVykaz), filterCriteria, False)
+                pZdrojDat = New Fw.Data.XPServerCollectionSourceSun(Me.Uow, GetType(ObneDor.EcoSun.Data.tOssVykaz), filterCriteria, False)
                 Fw.Win.SpolFun.BindXpoGridLookup(Me.BGridLookUpEditXnoVykaz, "Popis", pZdrojDat, String.Empty, New String() {"Popis", "Rok"})
 
                 If Me.oTlacakParametreSelneRix.Panel IsNot Nothing Then
-                    Dim lVykaz As Data.tOssVykaz
+                    Dim lVykaz As ObneDor.EcoSun.Data.tOssVykaz
                     If Me.oTlacakParametreSelneRix.Panel.GridView.GetSelectedRows.Count = 0 Then
-                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.FocusedRowHandle), Data.tOssVykaz)
+                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.FocusedRowHandle), ObneDor.EcoSun.Data.tOssVykaz)
                     Else
-                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.GetSelectedRows(0)), Data.tOssVykaz)
+                        lVykaz = CType(Me.oTlacakParametreSelneRix.Panel.GridView.GetRow(Me.oTlacakParametreSelneRix.Panel.GridView.GetSelectedRows(0)), ObneDor.EcoSun.Data.tOssVykaz)
                     End If
                     Me.BGridLookUpEditXnoVykaz.EditValue = lVykaz
                 End If
@@ -458,10 +458,10 @@ Public Class TlacakPuVystupy
         ' The rows combo is refilled from the newly selected record. When EditValue is empty, the
         ' old items remain.
         If Fw.Data.DataSpolFun.MaHodnotu(Me.BGridLookUpEditXnoVykaz.EditValue) Then
-            Dim queryDph As DevExpress.Xpo.XPQuery(Of Data.tDphVykazRiadok) = New DevExpress.Xpo.XPQuery(Of Data.tDphVykazRiadok)(Me.Uow)
-            Dim queryKV As DevExpress.Xpo.XPQuery(Of Data.tKontrolnyVykazRiadok) = New DevExpress.Xpo.XPQuery(Of Data.tKontrolnyVykazRiadok)(Me.Uow)
-            Dim querySV As DevExpress.Xpo.XPQuery(Of Data.tSuhrnnyVykazRiadok) = New DevExpress.Xpo.XPQuery(Of Data.tSuhrnnyVykazRiadok)(Me.Uow)
-            Dim queryOV As DevExpress.Xpo.XPQuery(Of Data.tOssVykazRiadok) = New DevExpress.Xpo.XPQuery(Of Data.tOssVykazRiadok)(Me.Uow)
+            Dim queryDph As DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tDphVykazRiadok) = New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tDphVykazRiadok)(Me.Uow)
+            Dim queryKV As DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tKontrolnyVykazRiadok) = New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tKontrolnyVykazRiadok)(Me.Uow)
+            Dim querySV As DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tSuhrnnyVykazRiadok) = New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tSuhrnnyVykazRiadok)(Me.Uow)
+            Dim queryOV As DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tOssVykazRiadok) = New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tOssVykazRiadok)(Me.Uow)
             Me.BCheckedComboBoxEditRiadkyPrehladu.Properties.Items.Clear()
 
             Select Case Me.oTlacakTree.ParentIndex
@@ -473,11 +473,11 @@ Public Class TlacakPuVystupy
                         ' ZiadnyRiadok is left out below, and the remaining groups are listed in
                         ' enum order as their descriptions.
                         Dim xQueryObjectSkupina = (From rp In queryDph
-                                                   Where rp.Vykaz.Oid = CType(Me.BGridLookUpEditXnoVykaz.EditValue, Data.tDphVykaz).Oid
+                                                   Where rp.Vykaz.Oid = CType(Me.BGridLookUpEditXnoVykaz.EditValue, ObneDor.EcoSun.Data.tDphVykaz).Oid
                                                    Group By rp.Definicia, rp.Definicia.Skupina Into rpg = Group
                                                    Select New With {Definicia.Skupina} Distinct).ToList()
                         For Each lItem In xQueryObjectSkupina.OrderBy(Function(x) x.Skupina)
-                            If Fw.Data.DataSpolFun.MaHodnotu(lItem.Skupina) AndAlso lItem.Skupina <> Data.eSkupinaVykazuDPH.ZiadnyRiadok Then
+                            If Fw.Data.DataSpolFun.MaHodnotu(lItem.Skupina) AndAlso lItem.Skupina <> ObneDor.EcoSun.Data.eSkupinaVykazuDPH.ZiadnyRiadok Then
                                 Me.BCheckedComboBoxEditRiadkyPrehladu.Properties.Items.Add(Fw.Base.Retazce.GetEnumDescription(lItem.Skupina))
                             End If
                         Next
@@ -491,7 +491,7 @@ Public Class TlacakPuVystupy
                         ' Row descriptions of the VAT return are listed alphabetically. They are
                         ' sent to RiadkyPrehladuDokladovDPH as strings.
                         Dim xQueryRiadokDph = (From rp In queryDph
-                                               Where rp.Vykaz.Oid = CType(Me.BGridLookUpEditXnoVykaz.EditValue, Data.tDphVykaz).Oid
+                                               Where rp.Vykaz.Oid = CType(Me.BGridLookUpEditXnoVykaz.EditValue, ObneDor.EcoSun.Data.tDphVykaz).Oid
                                                Group By rp.Definicia, rp.Definicia.Popis Into rpg = Group
                                                Select New With {Definicia.Popis} Distinct).ToList()
                         For Each lItem In xQueryRiadokDph.OrderBy(Function(x) x.Popis)
@@ -507,7 +507,7 @@ Public Class TlacakPuVystupy
                         ' VypocetPrehladuDokladovKV and VypocetPrehladuDokladovKVDodatocny receive
                         ' these values.
                         Dim xQueryRiadokKV = (From rp In queryKV
-                                              Where rp.Vykaz.Oid = CType(Me.BGridLookUpEditXnoVykaz.EditValue, Data.tKontrolnyVykaz).Oid
+                                              Where rp.Vykaz.Oid = CType(Me.BGridLookUpEditXnoVykaz.EditValue, ObneDor.EcoSun.Data.tKontrolnyVykaz).Oid
                                               Group By rp.Definicia, rp.Definicia.Riadok Into rpg = Group
                                               Select New With {Definicia.Riadok} Distinct).ToList()
                         For Each lItem In xQueryRiadokKV.OrderBy(Function(x) x.Riadok)
@@ -522,7 +522,7 @@ Public Class TlacakPuVystupy
                         ' Distinct codes of the summary rows are listed.
                         ' VypocetPrehladuDokladovPreSuhrnnyVykaz filters on the same Kod values.
                         Dim xQueryRiadokSV = (From rp In querySV
-                                              Where rp.Vykaz.Oid = CType(Me.BGridLookUpEditXnoVykaz.EditValue, Data.tSuhrnnyVykaz).Oid
+                                              Where rp.Vykaz.Oid = CType(Me.BGridLookUpEditXnoVykaz.EditValue, ObneDor.EcoSun.Data.tSuhrnnyVykaz).Oid
                                               Group By rp.Kod Into rpg = Group
                                               Select New With {Kod} Distinct).ToList()
                         For Each lItem In xQueryRiadokSV.OrderBy(Function(x) x.Kod)
@@ -535,7 +535,7 @@ Public Class TlacakPuVystupy
                 Case 322, 324
                     If Me.BLayoutControlItemRiadkyPrehladu.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always Then
                         Dim xQueryRiadokOV = (From rp In queryOV
-                                              Where rp.Vykaz.Oid = CType(Me.BGridLookUpEditXnoVykaz.EditValue, Data.tOssVykaz).Oid
+                                              Where rp.Vykaz.Oid = CType(Me.BGridLookUpEditXnoVykaz.EditValue, ObneDor.EcoSun.Data.tOssVykaz).Oid
                                               Group By rp.Kod Into rpg = Group
                                               Select New With {Kod} Distinct).ToList()
                         For Each lItem In xQueryRiadokOV.OrderBy(Function(x) x.Kod)
