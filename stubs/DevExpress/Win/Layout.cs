@@ -36,7 +36,7 @@ namespace DevExpress.XtraLayout.Utils
 namespace DevExpress.XtraLayout
 {
     public enum SizeConstraintsType { Default, Custom, SupportHorzAlignment, SupportVertAlignment }
-    public enum TextAlignModeItem { UseParentOptions, AutoSize, CustomSize, AutoSizeInLayoutControl }
+    public enum TextAlignModeItem { UseParentOptions, AutoSize, CustomSize, AutoSizeInLayoutControl, AlignLocal }
     public enum TextAlignModeGroup { UseParentOptions, AlignLocal, AlignWithChildren, AutoSize }
     public enum AutoAlignMode { AlignLocal, AlignGlobal, AutoSize }
     public enum ContentAlignment2 { }

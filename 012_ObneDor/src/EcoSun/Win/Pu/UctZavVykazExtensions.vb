@@ -50,7 +50,7 @@ Module UctZavVykazExtensions
               (d.ObdobieMesiac >= filter.Item1 And d.ObdobieMesiac <= filter.Item2))
   End Function
 
-  Public Function KontrolaUctovnejZavierky(vykaz As tUctZavVykaz) As Boolean
+  <System.Runtime.CompilerServices.Extension()> Public Function KontrolaUctovnejZavierky(vykaz As tUctZavVykaz) As Boolean
 
     Dim il As New InfoList(vykaz.Uow.AplikaciaData.OdkazAplikaciaWin)
     il.NastavNadpis("Kontrola účtovnej závierky")

@@ -628,9 +628,9 @@ Public Class uPanelGridHlavnaKniha
                     ' Aktiva, Naklad and Mim take lmd1 + lmd2; Pasiva, Vynos and Vysledok take
                     ' lmd1 - lmd2. With lmd1 = 1000 and lmd2 = 200 that is 1200 or 800. Accounts
                     ' of any other type keep their SkutocnyStav.
-                    If lhkNow.Ucet.Typ = (eTypUctu.Aktiva) Or lhkNow.Ucet.Typ = (eTypUctu.Naklad) Or lhkNow.Ucet.Typ = eTypUctu.Mim Then
+                    If lhkNow.Ucet.Typ = (eTypUctu.Aktívny) Or lhkNow.Ucet.Typ = (eTypUctu.Nákladový) Or lhkNow.Ucet.Typ = eTypUctu.Podsúvahový Then
                         lhkNow.SkutocnyStav = lmd1 + lmd2
-                    ElseIf lhkNow.Ucet.Typ = (eTypUctu.Pasiva) Or lhkNow.Ucet.Typ = (eTypUctu.Vynos) Or lhkNow.Ucet.Typ = (eTypUctu.Vysledok) Then
+                    ElseIf lhkNow.Ucet.Typ = (eTypUctu.Pasívny) Or lhkNow.Ucet.Typ = (eTypUctu.Výnosový) Or lhkNow.Ucet.Typ = (eTypUctu.Začiatočný) Then
                         lhkNow.SkutocnyStav = lmd1 - lmd2
                     End If
 

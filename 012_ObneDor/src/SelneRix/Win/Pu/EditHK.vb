@@ -43,7 +43,7 @@ Public Class EditHK
         ' Only opening-balance accounts may edit the opening debit and credit. If the account is
         ' missing, the comparison yields Nothing, which If treats as False, so both fields stay
         ' disabled.
-        If CType(EditObject, tHlavnaKniha).Ucet?.Typ = eTypUctu.MinRok Then
+        If CType(EditObject, tHlavnaKniha).Ucet?.Typ = eTypUctu.Začiatočný Then
             BCalcEditMinRokMD.Enabled = True
             BCalcEditMinRokDL.Enabled = True
         End If
