@@ -457,7 +457,8 @@ Public Class UnitOfWorkSun
         Return result.ToString
     End Function
 
-    Public Function Validacia(ByVal UowValidacia As eUowValidacia, Optional ByVal Tabulky() As Type = Nothing, Optional ByVal TestValidacie As Boolean = False) As Boolean
+    ' m012: callers that name no kind (012 ImportVypisov, ImportVypisovJu; 002/003 alike) ask for the whole validation.
+    Public Function Validacia(Optional ByVal UowValidacia As eUowValidacia = eUowValidacia.Všetko, Optional ByVal Tabulky() As Type = Nothing, Optional ByVal TestValidacie As Boolean = False) As Boolean
         Validacia = True
 
         ZoznamValidacnychSprav.Clear()

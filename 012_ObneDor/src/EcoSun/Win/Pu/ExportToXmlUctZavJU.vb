@@ -105,9 +105,9 @@ Public Class ExportToXmlUctZavJU
 
         ' At most one of the three flags is "1". A kind other than r, m or p writes "0" to all
         ' three.
-        lXml.SetElementValueByParentPath("//hlavicka/uctovnaZavierka", "uctovnaZavierka", 0, 0, "riadna", If(lDP.DruhUctovnejZavierky = eUZFOdruh.r, "1", "0"))
-        lXml.SetElementValueByParentPath("//hlavicka/uctovnaZavierka", "uctovnaZavierka", 0, 0, "mimoriadna", If(lDP.DruhUctovnejZavierky = eUZFOdruh.m, "1", "0"))
-        lXml.SetElementValueByParentPath("//hlavicka/uctovnaZavierka", "uctovnaZavierka", 0, 0, "priebezna", If(lDP.DruhUctovnejZavierky = eUZFOdruh.p, "1", "0"))
+        lXml.SetElementValueByParentPath("//hlavicka/uctovnaZavierka", "uctovnaZavierka", 0, 0, "riadna", If(lDP.DruhUctovnejZavierky = eUZFOdruh.UZ_riadna, "1", "0"))
+        lXml.SetElementValueByParentPath("//hlavicka/uctovnaZavierka", "uctovnaZavierka", 0, 0, "mimoriadna", If(lDP.DruhUctovnejZavierky = eUZFOdruh.UZ_mimoriadna, "1", "0"))
+        lXml.SetElementValueByParentPath("//hlavicka/uctovnaZavierka", "uctovnaZavierka", 0, 0, "priebezna", If(lDP.DruhUctovnejZavierky = eUZFOdruh.UZ_priebežná, "1", "0"))
 
         ' The "00" format pads to at least two digits, so month 3 becomes "03". A four-digit year
         ' such as 2024 stays "2024".

@@ -198,12 +198,12 @@ Public Class FormKontrolaSaldoHk
         ' Orange marks rows to check or within tolerance. Firebrick marks differences and states
         ' starting with "A –" or "B –". Bold marks the summary row with PrvyRozdiel set.
         If stav = "Preveriť" OrElse stav = "V tolerancii" Then
-            e.Appearance.ForeColor = Drawing.Color.DarkOrange
+            e.Appearance.ForeColor = System.Drawing.Color.DarkOrange
         ElseIf stav.Contains("Rozdiel") OrElse stav.StartsWith("A –") OrElse stav.StartsWith("B –") Then
-            e.Appearance.ForeColor = Drawing.Color.Firebrick
+            e.Appearance.ForeColor = System.Drawing.Color.Firebrick
         End If
         If TypeOf riadok Is tKontrolaSaldoHkSuhrn AndAlso
-            CType(riadok, tKontrolaSaldoHkSuhrn).PrvyRozdiel Then e.Appearance.FontStyleDelta = Drawing.FontStyle.Bold
+            CType(riadok, tKontrolaSaldoHkSuhrn).PrvyRozdiel Then e.Appearance.FontStyleDelta = System.Drawing.FontStyle.Bold
     End Sub
 
     Private Sub Vyprazdni()
@@ -439,7 +439,7 @@ Public Class FormKontrolaSaldoHk
                 Global.System.Environment.NewLine & $"Rok {param.Rok.Rok}; obdobia {param.ObdobieOd:00}–{param.ObdobieDo:00}; účty {param.MaskaUctu}; {If(param.PodlaDatumu, "podľa dátumu", "podľa zdroja")}" &
                 Global.System.Environment.NewLine & $"Mena {Vysledok.Snimka.DomacaMena}; tolerancia {param.Tolerancia:n2}; {Vysledok.Cas:dd.MM.yyyy HH:mm:ss}; {user}" &
                 Global.System.Environment.NewLine & "Aktuálny filtrovaný pohľad. Počiatočné stavy sa odsúhlasujú súhrnne za účet." & nalezy)
-            hf.Header.Font = New Drawing.Font("Arial", 8)
+            hf.Header.Font = New System.Drawing.Font("Arial", 8)
             pcl.PageHeaderFooter = hf
             pcl.CreateDocument()
             Return pcl

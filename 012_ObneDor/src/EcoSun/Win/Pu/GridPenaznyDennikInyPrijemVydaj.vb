@@ -23,7 +23,7 @@ Public Class GridPenaznyDennikInyPrijemVydaj
         Dim uow As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(Me.AplikaciaData)
         ' FixCriteria must be set before PDCol is built, because the collection takes the same
         ' criteria and so lists only documents of the InyPostup agenda.
-        UPanelGridPokDok.FixCriteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("AgendaDennik.Kod=?", ObneDor.EcoSun.Data.eJUagenda.InyPostup)
+        UPanelGridPokDok.FixCriteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("AgendaDennik.Kod=?", ObneDor.EcoSun.Data.eJUagenda.InyPrijem_InyVydaj)
         PDCol = New XPServerCollectionSourceSun(uow, GetType(ObneDor.EcoSun.Data.tPenaznyDennikDoklad), UPanelGridPokDok.FixCriteria, False)
         'To mi inicializuje panel , naplni grid a da do preferencii
         UPanelGridPokDok.InitAsParent(PDCol, GetType(EditPenaznyDennik), AplikaciaWin, False, False)

@@ -157,9 +157,9 @@ Partial Public Class GridPrehladPD
         If priebPolozky.Count > 0 Then
             ' The journal with Kod eJUagenda.priebPolozka supplies the opening balance of the
             ' clearing-items row. If no such journal exists, both opening balances stay 0.
-            If Uow.FindObject(Of tAgendaPenaznyDennik)(CriteriaOperator.Parse(String.Format("{0} = ?", "Kod"), eJUagenda.priebPolozka)) IsNot Nothing Then
-                ukPocstav = Uow.FindObject(Of tAgendaPenaznyDennik)(CriteriaOperator.Parse(String.Format("{0} = ?", "Kod"), eJUagenda.priebPolozka)).PocStav
-                ukPocstavCM = Uow.FindObject(Of tAgendaPenaznyDennik)(CriteriaOperator.Parse(String.Format("{0} = ?", "Kod"), eJUagenda.priebPolozka)).PocStavCM
+            If Uow.FindObject(Of tAgendaPenaznyDennik)(CriteriaOperator.Parse(String.Format("{0} = ?", "Kod"), eJUagenda.PriebeznaPolozka)) IsNot Nothing Then
+                ukPocstav = Uow.FindObject(Of tAgendaPenaznyDennik)(CriteriaOperator.Parse(String.Format("{0} = ?", "Kod"), eJUagenda.PriebeznaPolozka)).PocStav
+                ukPocstavCM = Uow.FindObject(Of tAgendaPenaznyDennik)(CriteriaOperator.Parse(String.Format("{0} = ?", "Kod"), eJUagenda.PriebeznaPolozka)).PocStavCM
             End If
         End If
 

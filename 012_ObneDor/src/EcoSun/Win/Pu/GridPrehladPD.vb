@@ -6,7 +6,7 @@ Imports ObneDor.Fw.Win
 Namespace EcoSun.Win.Pu
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class GridPrehladPD
-    Inherits ObneDor.Fw.Win.bXtraFormEcoSun
+    Inherits ObneDor.EcoSun.Win.bXtraFormEcoSun
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

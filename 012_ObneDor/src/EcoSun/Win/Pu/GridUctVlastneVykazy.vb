@@ -39,7 +39,7 @@ Public Class GridUctVlastneVykazy
         Me.UrobNadpisRot(Me.Text, True)
 
         Dim Uow As New UnitOfWorkEcoSun(Me.AplikaciaData)
-        XpColCollection = New XPServerCollectionSourceSun(Uow, GetType(tUctZavVykaz), CriteriaOperator.Parse("Definicia.DruhVykazu = ?", eDruhVykazu.Vlastné), False)
+        XpColCollection = New XPServerCollectionSourceSun(Uow, GetType(tUctZavVykaz), CriteriaOperator.Parse("Definicia.DruhVykazu = ?", eDruhVykazu.Vlastny), False)
         Me.UPanelGridVykaz.InitAsParent(XpColCollection, GetType(EditUctZav), Me.AplikaciaWin, False, False)
 
         ' Must follow InitAsParent, because the rows panel binds to the statement panel through

@@ -11,14 +11,16 @@ Namespace EcoSun.Win.Pu
         UztvaraciaDavka = 2
         VygenerovanaDavka = 3
         KontrolnaDavka = 4
-        ' other names of the written batch (FormGenerDokladKK, FormGenerovanieUctDavkyPu, FormGenerovanieUctDavkyMajetok)
+        ' other names of the written batch (FormGenerDokladKK, FormGenerovanieUctDavkyPu, FormGenerovanieUctDavkyMajetok, FormGenerovanieUctDavkyOprPol)
         Uloz = VygenerovanaDavka
         Generovanie_Ulozenie = VygenerovanaDavka
         Editovat = VygenerovanaDavka
+        Zapis = VygenerovanaDavka
         ' other names of the control batch (the same forms when nothing is written)
         Generovanie_bezne_ulozenia = KontrolnaDavka
         Generovanie_Kontrola = KontrolnaDavka
         Pridavat = KontrolnaDavka
+        Kontrola = KontrolnaDavka
     End Enum
 
 End Namespace

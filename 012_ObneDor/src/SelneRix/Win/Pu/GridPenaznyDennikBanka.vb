@@ -20,7 +20,7 @@ Public Class GridPenaznyDennikBanka
         Dim uow As New UnitOfWorkSelneRix(AplikaciaData)
         ' Limits the list to bank-journal documents. It is set before PDCol is built because the
         ' collection takes the same criteria.
-        UPanelGridPokDok.FixCriteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("AgendaDennik.Kod=?", eJUagenda.BankovyDennik)
+        UPanelGridPokDok.FixCriteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("AgendaDennik.Kod=?", eJUagenda.Banka)
         PDCol = New Fw.Data.XPServerCollectionSourceSun(uow, GetType(tPenaznyDennikDoklad), UPanelGridPokDok.FixCriteria, False)
         UPanelGridPokDok.InitAsParent(PDCol, GetType(EditPenaznyDennik), AplikaciaWin, False, False)
     End Sub
@@ -48,7 +48,7 @@ Public Class GridPenaznyDennikBanka
     Private Sub XtraTabControl1_InitVisibility(tabControl As Fw.Win.bXtraTabControl) Handles XtraTabControl1.InitVisibility
         ' Overrides the designer settings: the VAT tab is shown only for VAT payers, and
         ' contra-entries and attachments stay hidden.
-        TabPageDPH.Visibility = MyBase.AplikaciaDataSelneRix.PlatcaDPH
+        TabPageDPH.Visibility = MyBase.AplikaciaDataEcoSun.PlatcaDPH
         TabPageKontacie.Visibility = False
         tabPrilohy.Visibility = False
     End Sub
