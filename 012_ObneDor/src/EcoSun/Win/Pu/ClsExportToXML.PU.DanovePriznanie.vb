@@ -43,9 +43,9 @@ Namespace EcoSun.Win.Pu
 
         ' For the three known kinds of return, exactly one of rdp, odp and ddp becomes "1". Any
         ' other DruhDanovehoPriznania value writes "0" to all three.
-        lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "rdp", If(lDP.DruhDanovehoPriznania <> eDppoDruhPriznania.Riadne, "0", "1"))
-        lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "odp", If(lDP.DruhDanovehoPriznania <> eDppoDruhPriznania.Opravne, "0", "1"))
-        lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "ddp", If(lDP.DruhDanovehoPriznania <> eDppoDruhPriznania.Dodatocne, "0", "1"))
+        lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "rdp", If(lDP.DruhDanovehoPriznania <> eDppoDruhPriznania.Daňové_priznanie, "0", "1"))
+        lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "odp", If(lDP.DruhDanovehoPriznania <> eDppoDruhPriznania.Opravné_daňové_priznanie, "0", "1"))
+        lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "ddp", If(lDP.DruhDanovehoPriznania <> eDppoDruhPriznania.Dodatočné_daňové_priznanie, "0", "1"))
 
         ' The dots in "dd.MM.yyyy" are literal characters, not the culture's date separator, so 5
         ' March 2024 becomes 05.03.2024. These two period dates have no Date.MinValue test.
@@ -841,10 +841,10 @@ Namespace EcoSun.Win.Pu
             ' In this branch S13sposobPlatby is Poukazka, so poukazka is always "1". The Else
             ' branch writes only ucet: "1" when the method is Ucet, and "0" for any other method,
             ' with no poukazka element.
-            If lDP.S13sposobPlatby = eDppoSposobPlatby.Poukazka Then
-                lXml.SetElementValueByParentPath("//telo/vrateniePreplatku/sposobPlatby", "sposobPlatby", 0, 0, "poukazka", If(lDP.S13sposobPlatby <> eDppoSposobPlatby.Poukazka, "0", "1"))
+            If lDP.S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou Then
+                lXml.SetElementValueByParentPath("//telo/vrateniePreplatku/sposobPlatby", "sposobPlatby", 0, 0, "poukazka", If(lDP.S13sposobPlatby <> eDppoSposobPlatby.Poštovou_poukážkou, "0", "1"))
             Else
-                lXml.SetElementValueByParentPath("//telo/vrateniePreplatku/sposobPlatby", "sposobPlatby", 0, 0, "ucet", If(lDP.S13sposobPlatby <> eDppoSposobPlatby.Ucet, "0", "1"))
+                lXml.SetElementValueByParentPath("//telo/vrateniePreplatku/sposobPlatby", "sposobPlatby", 0, 0, "ucet", If(lDP.S13sposobPlatby <> eDppoSposobPlatby.Na_účet, "0", "1"))
             End If
         End If
         ' The IBAN is written whether or not a refund is requested.

@@ -397,7 +397,7 @@ Partial Class EditDanovePriznanieVykaz
         If EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Prevod Then
             BChs13ziadamUcet.Checked = True
             BChs13ziadamPoukazkou.Checked = False
-        ElseIf EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poukazka Then
+        ElseIf EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou Then
             BChs13ziadamUcet.Checked = False
             BChs13ziadamPoukazkou.Checked = True
         Else

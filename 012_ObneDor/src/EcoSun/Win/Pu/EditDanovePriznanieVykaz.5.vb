@@ -176,11 +176,11 @@ Partial Public Class EditDanovePriznanieVykaz
     ''' </summary>
     Private Sub EditUctZav_BeforeEditObjectSave() Handles Me.BeforeEditObjectSave
         If BChs13ziadamUcet.Checked Then
-            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Ucet
+            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Na_účet
         ElseIf BChs13ziadamPoukazkou.Checked Then
-            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poukazkou
+            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou
         Else
-            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Nevybrane
+            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Nič
         End If
     End Sub
 

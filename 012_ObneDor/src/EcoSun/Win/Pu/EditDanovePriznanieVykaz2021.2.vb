@@ -82,7 +82,7 @@ Partial Public Class EditDanovePriznanieVykaz2021
         '------------------------------------------------------------------------------
         If CType(Me.EditObject, tDanovePriznanieVykaz).VratitPreplatok Then 'Vrátiť preplatok
             BChs13ziadamPreplatok.Checked = True
-            If CType(Me.EditObject, tDanovePriznanieVykaz).S13sposobPlatby = eDppoSposobPlatby.Poukazkou Then 'Spôsob platby poukážkou
+            If CType(Me.EditObject, tDanovePriznanieVykaz).S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou Then 'Spôsob platby poukážkou
                 BChs13ziadamPoukazkou.Checked = True
                 BChs13ziadamUcet.Checked = False
             Else

@@ -62,7 +62,7 @@ Partial Public Class EditDanovePriznanieVykaz2022
 		If CType(EditObject, tDanovePriznanieVykaz).VratitPreplatok Then
 			BChs13ziadamPreplatok.Checked = True
 			' Any payment method other than Poukazka is shown as payment to an account.
-			If CType(EditObject, tDanovePriznanieVykaz).S13sposobPlatby = eDppoSposobPlatby.Poukazka Then
+			If CType(EditObject, tDanovePriznanieVykaz).S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou Then
 				BChs13ziadamPoukazkou.Checked = True
 				BChs13ziadamUcet.Checked = False
 			Else

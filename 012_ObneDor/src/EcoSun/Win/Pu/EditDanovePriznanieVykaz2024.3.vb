@@ -90,7 +90,7 @@ Partial Public Class EditDanovePriznanieVykaz2024
             BChs13ziadamPreplatok.Checked = True
             ' Only Poukazka selects the voucher box. Every other payment method, including an
             ' unset one, shows as payment to an account.
-            If EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poukazka Then
+            If EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou Then
                 BChs13ziadamPoukazkou.Checked = True
                 BChs13ziadamUcet.Checked = False
             Else

@@ -79,10 +79,10 @@ Namespace EcoSun.Win.Pu
             ' The refund payment method is not bound; the two checkboxes are set by hand from
             ' S13sposobPlatby here and written back in BeforeEditObjectSave. Any value other than
             ' Ucet or Poukazkou leaves both unticked.
-            If EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Ucet Then
+            If EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Na_účet Then
                 Me.BChs13ziadamUcet.Checked = True
                 Me.BChs13ziadamPoukazkou.Checked = False
-            ElseIf EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poukazkou Then
+            ElseIf EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou Then
                 Me.BChs13ziadamUcet.Checked = False
                 Me.BChs13ziadamPoukazkou.Checked = True
             Else
@@ -388,11 +388,11 @@ Namespace EcoSun.Win.Pu
             ' ticked the method is saved as Nevybran, so the two checkboxes alone decide what is
             ' stored.
             If BChs13ziadamUcet.Checked Then
-                EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Ucet
+                EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Na_účet
             ElseIf BChs13ziadamPoukazkou.Checked Then
-                EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poukazkou
+                EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou
             Else
-                EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Nevybran
+                EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Nič
             End If
         End Sub
         Private Sub BCheckEditZamknuty_EditValueChanged(sender As Object, e As EventArgs) Handles BCheckEditZamknuty.EditValueChanged

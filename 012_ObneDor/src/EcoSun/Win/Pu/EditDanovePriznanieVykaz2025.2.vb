@@ -103,7 +103,7 @@ Partial Public Class EditDanovePriznanieVykaz2025
 		End If
 
 		' A return type outside these three values leaves all three boxes unchecked.
-		If CType(EditObject, tDanovePriznanieVykaz).DruhDanovehoPriznania = eDppoDruhPriznania.Riadne Then
+		If CType(EditObject, tDanovePriznanieVykaz).DruhDanovehoPriznania = eDppoDruhPriznania.Daňové_priznanie Then
 			BCheckEditDruhDP1.Checked = True
 			BCheckEditDruhDPopr.Checked = False
 			BCheckEditDruhDPdod.Checked = False

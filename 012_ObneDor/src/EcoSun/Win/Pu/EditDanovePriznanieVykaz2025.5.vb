@@ -68,7 +68,7 @@ Partial Public Class EditDanovePriznanieVykaz2025
         BindXpoCheckEdit(BChs13ziadamPreplatok, "VratitPreplatok")
 
         ' Spôsob platby
-        If EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Ucet Then
+        If EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Na_účet Then
             ' The payment method is one enum value shown as two check boxes that are not bound.
             ' Here they are only set from the record. Any value other than Ucet or PoukazkouUcet
             ' leaves both unchecked.

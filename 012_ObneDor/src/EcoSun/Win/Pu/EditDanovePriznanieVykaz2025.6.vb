@@ -18,21 +18,21 @@ Partial Public Class EditDanovePriznanieVykaz2025
     ''' </summary>
     Private Sub EditUctZav_BeforeEditObjectSave() Handles Me.BeforeEditObjectSave
         If BChs13ziadamUcet.Checked = True Then
-            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Ucet
+            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Na_účet
         ElseIf BChs13ziadamPoukazkou.Checked = True Then
-            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poukazkou
+            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou
         Else
             EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Hotovost
         End If
 
         If BCheckEditDruhDP1.Checked = True Then
-            EditObjectDP.DruhDanovehoPriznania = eDppoDruhPriznania.RiadnepDP
+            EditObjectDP.DruhDanovehoPriznania = eDppoDruhPriznania.Daňové_priznanie
         ElseIf BCheckEditDruhDPopr.Checked = True Then
-            EditObjectDP.DruhDanovehoPriznania = eDppoDruhPriznania.OpravneDP
+            EditObjectDP.DruhDanovehoPriznania = eDppoDruhPriznania.Opravné_daňové_priznanie
         ElseIf BCheckEditDruhDPdod.Checked = True Then
-            EditObjectDP.DruhDanovehoPriznania = eDppoDruhPriznania.DodatocneDP
+            EditObjectDP.DruhDanovehoPriznania = eDppoDruhPriznania.Dodatočné_daňové_priznanie
         Else
-            EditObjectDP.DruhDanovehoPriznania = eDppoDruhPriznania.RiadnepDP
+            EditObjectDP.DruhDanovehoPriznania = eDppoDruhPriznania.Daňové_priznanie
         End If
     End Sub
 

@@ -71,15 +71,15 @@ Partial Public Class EditDanovePriznanieVykazJU
         ' are cleared whatever method is stored.
         If CType(EditObject, tDanovePriznanieVykazJU).S13VratitPreplatok Then
             Me.BChs13ziadamPreplatok.Checked = True
-            If CType(EditObject, tDanovePriznanieVykazJU).S13sposobPlatby = eDpfoSposobPlatby.PoukazkouSlovenskou Then
+            If CType(EditObject, tDanovePriznanieVykazJU).S13sposobPlatby = eDpfoSposobPlatby.Poštovou_poukážkou Then
                 Me.BChs13ziadamPoukazkou.Checked = True
                 Me.BChs13ziadamUcet.Checked = False
                 Me.BCs13ZiadamUcetZahranicny.Checked = False
-            ElseIf CType(EditObject, tDanovePriznanieVykazJU).S13sposobPlatby = eDpfoSposobPlatby.UcetSlovensky Then
+            ElseIf CType(EditObject, tDanovePriznanieVykazJU).S13sposobPlatby = eDpfoSposobPlatby.Na_účet Then
                 Me.BChs13ziadamPoukazkou.Checked = False
                 Me.BChs13ziadamUcet.Checked = True
                 Me.BCs13ZiadamUcetZahranicny.Checked = False
-            ElseIf CType(EditObject, tDanovePriznanieVykazJU).S13sposobPlatby = eDpfoSposobPlatby.UcetZahranicny Then
+            ElseIf CType(EditObject, tDanovePriznanieVykazJU).S13sposobPlatby = eDpfoSposobPlatby.Na_účet_v_zahranici Then
                 Me.BChs13ziadamPoukazkou.Checked = False
                 Me.BChs13ziadamUcet.Checked = False
                 Me.BCs13ZiadamUcetZahranicny.Checked = True
@@ -97,15 +97,15 @@ Partial Public Class EditDanovePriznanieVykazJU
 
         ' Only one of the three return-type boxes ends up checked. A value outside regular,
         ' corrected and supplementary clears all three rather than keeping what the designer set.
-        If CType(EditObject, tDanovePriznanieVykazJU).DruhDanovehoPriznania = eDpfoDruhPriznania.Riadne Then
+        If CType(EditObject, tDanovePriznanieVykazJU).DruhDanovehoPriznania = eDpfoDruhPriznania.Daňové_priznanie Then
             Me.BCheckEditDruhDP1.Checked = True
             Me.BCheckEditDruhDPopr.Checked = False
             Me.BCheckEditDruhDPdod.Checked = False
-        ElseIf CType(EditObject, tDanovePriznanieVykazJU).DruhDanovehoPriznania = eDpfoDruhPriznania.Opravne Then
+        ElseIf CType(EditObject, tDanovePriznanieVykazJU).DruhDanovehoPriznania = eDpfoDruhPriznania.Opravné_daňové_priznanie Then
             Me.BCheckEditDruhDP1.Checked = False
             Me.BCheckEditDruhDPopr.Checked = True
             Me.BCheckEditDruhDPdod.Checked = False
-        ElseIf CType(EditObject, tDanovePriznanieVykazJU).DruhDanovehoPriznania = eDpfoDruhPriznania.Dodatocne Then
+        ElseIf CType(EditObject, tDanovePriznanieVykazJU).DruhDanovehoPriznania = eDpfoDruhPriznania.Dodatočné_daňové_priznanie Then
             Me.BCheckEditDruhDP1.Checked = False
             Me.BCheckEditDruhDPopr.Checked = False
             Me.BCheckEditDruhDPdod.Checked = True

@@ -333,13 +333,13 @@ Partial Public Class EditDanovePriznanieVykazJU
         ' With no box checked the return type falls back to RadnePriznanie, the same value the
         ' first box gives. An unset form therefore always saves as RadnePriznanie.
         If BCheckEditDruhDP1.Checked = True Then
-            EditObjectDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.RadnePriznanie
+            EditObjectDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.Daňové_priznanie
         ElseIf BCheckEditDruhDPopr.Checked = True Then
-            EditObjectDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.OpravnePriznaniePoDruhomPriznania
+            EditObjectDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.Opravné_daňové_priznanie
         ElseIf BCheckEditDruhDPdod.Checked = True Then
-            EditObjectDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.DodatocnePriznaniePoDruhomPriznani
+            EditObjectDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.Dodatočné_daňové_priznanie
         Else
-            EditObjectDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.RadnePriznanie
+            EditObjectDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.Daňové_priznanie
         End If
 
     End Sub

@@ -379,15 +379,15 @@ Namespace EcoSun.Win.Pu
       ' time this runs, and at most one of them ends up checked. _3ucet checks BChs13ziadamUcet,
       ' poukazka checks BChs13ziadamPoukazkou, and _5zahranicie checks BCs13ZiadamUcetZahranicny.
       ' Nothing in this block writes the boxes back to S13sposobPlatby.
-      If EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby._3ucet Then
+      If EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Na_účet Then
         BChs13ziadamUcet.Checked = True
         BChs13ziadamPoukazkou.Checked = False
         BCs13ZiadamUcetZahranicny.Checked = False
-      ElseIf EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.poukazka Then
+      ElseIf EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Poštovou_poukážkou Then
         BChs13ziadamUcet.Checked = False
         BChs13ziadamPoukazkou.Checked = True
         BCs13ZiadamUcetZahranicny.Checked = False
-      ElseIf EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby._5zahranicie Then
+      ElseIf EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Na_účet_v_zahranici Then
         BChs13ziadamUcet.Checked = False
         BChs13ziadamPoukazkou.Checked = False
         BCs13ZiadamUcetZahranicny.Checked = True

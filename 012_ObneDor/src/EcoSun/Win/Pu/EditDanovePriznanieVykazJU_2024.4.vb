@@ -606,29 +606,29 @@ Partial Public Class EditDanovePriznanieVykazJU_2024
         ' The branch order sets precedence when several boxes are checked: account first, then
         ' voucher, then foreign account.
         If BChs13ziadamUcet.Checked Then
-            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.uctom
+            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Na_účet
         ElseIf BChs13ziadamPoukazkou.Checked Then
-            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Poukazkou
+            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Poštovou_poukážkou
 
         ElseIf BCs13ZiadamUcetZahranicny.Checked Then
-            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.ucetZahranicny   '22.3.2020
+            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Na_účet_v_zahranici   '22.3.2020
         Else
             ' With no payment box checked the method is stored as neurceny rather than kept at its
             ' earlier value.
-            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.neurceny
+            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Nič
         End If
 
         ' Precedence is riadna, then oprava, then dodatocne.
         If BCheckEditDruhDP1.Checked Then
-            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.riadna
+            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.Daňové_priznanie
         ElseIf BCheckEditDruhDPopr.Checked Then
-            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.oprava
+            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.Opravné_daňové_priznanie
         ElseIf BCheckEditDruhDPdod.Checked Then
-            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.dodatocne
+            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.Dodatočné_daňové_priznanie
         Else
             ' With no return type box checked the return is saved as riadna, the same as when the
             ' first box is checked.
-            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.riadna
+            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.Daňové_priznanie
         End If
 
     End Sub

@@ -61,15 +61,15 @@ Partial Public Class EditDanovePriznanieVykazJU_2025
         ' stored.
         If CType(EditObject, ObneDor.EcoSun.Data.tDanovePriznanieVykazJU).S13VratitPreplatok = True Then
             BChs13ziadamPreplatok.Checked = True
-            If CType(EditObject, ObneDor.EcoSun.Data.tDanovePriznanieVykazJU).S13sposobPlatby = eDpfoSposobPlatby.typPoukazka Then
+            If CType(EditObject, ObneDor.EcoSun.Data.tDanovePriznanieVykazJU).S13sposobPlatby = eDpfoSposobPlatby.Poštovou_poukážkou Then
                 BChs13ziadamPoukazkou.Checked = True
                 BChs13ziadamUcet.Checked = False
                 BCs13ZiadamUcetZahranicny.Checked = False
-            ElseIf CType(EditObject, ObneDor.EcoSun.Data.tDanovePriznanieVykazJU).S13sposobPlatby = eDpfoSposobPlatby.typUcet Then
+            ElseIf CType(EditObject, ObneDor.EcoSun.Data.tDanovePriznanieVykazJU).S13sposobPlatby = eDpfoSposobPlatby.Na_účet Then
                 BChs13ziadamPoukazkou.Checked = False
                 BChs13ziadamUcet.Checked = True
                 BCs13ZiadamUcetZahranicny.Checked = False
-            ElseIf CType(EditObject, ObneDor.EcoSun.Data.tDanovePriznanieVykazJU).S13sposobPlatby = eDpfoSposobPlatby.typZahranicny Then
+            ElseIf CType(EditObject, ObneDor.EcoSun.Data.tDanovePriznanieVykazJU).S13sposobPlatby = eDpfoSposobPlatby.Na_účet_v_zahranici Then
                 BChs13ziadamPoukazkou.Checked = False
                 BChs13ziadamUcet.Checked = False
                 BCs13ZiadamUcetZahranicny.Checked = True
@@ -87,15 +87,15 @@ Partial Public Class EditDanovePriznanieVykazJU_2025
 
         ' The return-type boxes are set by hand in the same way. A known DruhDanovehoPriznania
         ' checks exactly one box; any other value leaves all three cleared.
-        If CType(EditObject, ObneDor.EcoSun.Data.tDanovePriznanieVykazJU).DruhDanovehoPriznania = eDpfoDruhPriznania.typ1 Then
+        If CType(EditObject, ObneDor.EcoSun.Data.tDanovePriznanieVykazJU).DruhDanovehoPriznania = eDpfoDruhPriznania.Daňové_priznanie Then
             BCheckEditDruhDP1.Checked = True
             BCheckEditDruhDPopr.Checked = False
             BCheckEditDruhDPdod.Checked = False
-        ElseIf CType(EditObject, ObneDor.EcoSun.Data.tDanovePriznanieVykazJU).DruhDanovehoPriznania = eDpfoDruhPriznania.typOpravene Then
+        ElseIf CType(EditObject, ObneDor.EcoSun.Data.tDanovePriznanieVykazJU).DruhDanovehoPriznania = eDpfoDruhPriznania.Opravné_daňové_priznanie Then
             BCheckEditDruhDP1.Checked = False
             BCheckEditDruhDPopr.Checked = True
             BCheckEditDruhDPdod.Checked = False
-        ElseIf CType(EditObject, ObneDor.EcoSun.Data.tDanovePriznanieVykazJU).DruhDanovehoPriznania = eDpfoDruhPriznania.typDodatocne Then
+        ElseIf CType(EditObject, ObneDor.EcoSun.Data.tDanovePriznanieVykazJU).DruhDanovehoPriznania = eDpfoDruhPriznania.Dodatočné_daňové_priznanie Then
             BCheckEditDruhDP1.Checked = False
             BCheckEditDruhDPopr.Checked = False
             BCheckEditDruhDPdod.Checked = True

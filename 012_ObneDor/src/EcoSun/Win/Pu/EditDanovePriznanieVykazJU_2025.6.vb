@@ -48,15 +48,15 @@ Partial Public Class EditDanovePriznanieVykazJU_2025
         ' S13sposobPlatby, so at most one of them starts checked. Any value other than Ucet,
         ' Poukazka or Zahranicie, including a new enum member, falls to the last branch and leaves
         ' all three cleared.
-        If EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Ucet Then
+        If EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Na_účet Then
             BChs13ziadamUcet.Checked = True
             BChs13ziadamPoukazkou.Checked = False
             BCs13ZiadamUcetZahranicny.Checked = False
-        ElseIf EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Poukazka Then
+        ElseIf EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Poštovou_poukážkou Then
             BChs13ziadamUcet.Checked = False
             BChs13ziadamPoukazkou.Checked = True
             BCs13ZiadamUcetZahranicny.Checked = False
-        ElseIf EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Zahranicie Then
+        ElseIf EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Na_účet_v_zahranici Then
             BChs13ziadamUcet.Checked = False
             BChs13ziadamPoukazkou.Checked = False
             BCs13ZiadamUcetZahranicny.Checked = True

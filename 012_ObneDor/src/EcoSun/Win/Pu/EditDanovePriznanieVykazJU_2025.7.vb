@@ -137,7 +137,7 @@ Partial Public Class EditDanovePriznanieVykazJU_2025
         ElseIf BChs13ziadamPoukazkou.Checked Then
             EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.PoukazkaInak
         ElseIf BCs13ZiadamUcetZahranicny.Checked Then
-            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.UctomZahranicia
+            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Na_účet_v_zahranici
         Else
             EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.SpravanePoziadavky
         End If
@@ -145,13 +145,13 @@ Partial Public Class EditDanovePriznanieVykazJU_2025
         ' the regular box is checked. A corrective return takes precedence over a supplementary
         ' one when both are checked.
         If BCheckEditDruhDP1.Checked Then
-            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.DPFO
+            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.Daňové_priznanie
         ElseIf BCheckEditDruhDPopr.Checked Then
-            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.DPFOopravne
+            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.Opravné_daňové_priznanie
         ElseIf BCheckEditDruhDPdod.Checked Then
-            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.DPFOdodatocne
+            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.Dodatočné_daňové_priznanie
         Else
-            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.DPFO
+            EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.Daňové_priznanie
         End If
 
     End Sub

@@ -122,7 +122,7 @@ Namespace EcoSun.Win.Pu
             ' back to Opravne, so the round trip keeps the value.
             If EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Patny Then
                 BCheckEditDruhDPpriznanie.Checked = True
-            ElseIf EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Dodatocne Then
+            ElseIf EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Dodatočné_daňové_priznanie Then
                 BCheckEditDruhDPdodatocne.Checked = True
             Else
                 BCheckEditDruhDPopravne.Checked = True
@@ -241,9 +241,9 @@ Namespace EcoSun.Win.Pu
             If BCheckEditDruhDPpriznanie.Checked Then
                 EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Patny
             ElseIf BCheckEditDruhDPdodatocne.Checked Then
-                EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Dodatocne
+                EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Dodatočné_daňové_priznanie
             Else
-                EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Opravne
+                EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Opravné_daňové_priznanie
             End If
 
             If BCheckEditPodavaDedic.Checked Then

@@ -82,7 +82,7 @@ Public Class EditDphVykaz
     ' SetEnableDisable and in SelectedIndexChanged.
     BRadioGroupStav.Properties.Items.Item(0).Value = eDphVykazStav.Nacitany
     BRadioGroupStav.Properties.Items.Item(1).Value = eDphVykazStav.Ulozeny
-    BRadioGroupStav.Properties.Items.Item(2).Value = eDphVykazStav.Dodatocny
+    BRadioGroupStav.Properties.Items.Item(2).Value = eDphVykazStav.Dodatočné
     BRadioGroupStav.DataBindings.Add(New Binding("EditValue", EditCollection, "StavDP", True))
 
     BRadioGroupPlatitelDane.Properties.Items.Item(0).Value = eDphPlatitelDane.obePrehlady
@@ -140,17 +140,17 @@ Public Class EditDphVykaz
 
     Dim blnUzavrety As Boolean = Me.EditObjectVykaz.Uzavrety
 
-    BDateEditOd.Enabled = Not blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatocny)
-    BDateEditDo.Enabled = Not blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatocny)
-    BLookUpEditDefinicia.Enabled = Not blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatocny)
-    BLookUpEditXpcKontrolnyVykaz.Enabled = Not blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatocny)
-    BImageComboBoxTyp.Enabled = Not blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatocny)
-    BCalcEditMesKvart.Enabled = Not blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatocny)
-    BCalcEditRok.Enabled = Not blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatocny)
+    BDateEditOd.Enabled = Not blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatočné)
+    BDateEditDo.Enabled = Not blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatočné)
+    BLookUpEditDefinicia.Enabled = Not blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatočné)
+    BLookUpEditXpcKontrolnyVykaz.Enabled = Not blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatočné)
+    BImageComboBoxTyp.Enabled = Not blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatočné)
+    BCalcEditMesKvart.Enabled = Not blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatočné)
+    BCalcEditRok.Enabled = Not blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatočné)
     ' Unlike the fields above, this one is enabled only when the record is closed and not in the
     ' Dodatocny state.
-    BRadioGroupPlatitelDane.Enabled = blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatocny)
-    BDateEditDodatocneDP.Enabled = Not blnUzavrety And EditObjectVykaz.StavDP = eDphVykazStav.Dodatocny
+    BRadioGroupPlatitelDane.Enabled = blnUzavrety And Not (EditObjectVykaz.StavDP = eDphVykazStav.Dodatočné)
+    BDateEditDodatocneDP.Enabled = Not blnUzavrety And EditObjectVykaz.StavDP = eDphVykazStav.Dodatočné
     ' The label depends on the zeroing in ZmenMesiacKvartal: a non-zero Kvartal means quarterly.
     If EditObjectVykaz.Kvartal = 0 Then
       LayoutControlItemMesKvart.Text = "Mesiac"
@@ -161,7 +161,7 @@ Public Class EditDphVykaz
     ' The state can be changed only on a closed record. In the Dodatocny state the whole group is
     ' locked. Otherwise the Dodatocny option (item 2) is disabled.
     BRadioGroupStav.Enabled = blnUzavrety
-    If EditObjectVykaz.StavDP = eDphVykazStav.Dodatocny Then
+    If EditObjectVykaz.StavDP = eDphVykazStav.Dodatočné Then
       BRadioGroupStav.Enabled = False
     Else
       BRadioGroupStav.Properties.Items(2).Enabled = False

@@ -129,17 +129,17 @@ Public Class ExportToXmlDPH_DP
         ' dodatočné daňové priznanie
 
         Select Case lDphVykaz.StavDP
-            Case eDphVykazStav.Riadny
+            Case eDphVykazStav.Riadne
                 lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "rdp", CStr(1))
                 lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "odp", CStr(0))
                 lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "ddp", CStr(0))
                 lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "datumZisteniaDdp", String.Empty)
-            Case eDphVykazStav.Opravny
+            Case eDphVykazStav.Opravné
                 lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "rdp", CStr(0))
                 lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "odp", CStr(1))
                 lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "ddp", CStr(0))
                 lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "datumZisteniaDdp", String.Empty)
-            Case eDphVykazStav.Dodatocny
+            Case eDphVykazStav.Dodatočné
                 lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "rdp", CStr(0))
                 lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "odp", CStr(0))
                 lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "ddp", CStr(1))

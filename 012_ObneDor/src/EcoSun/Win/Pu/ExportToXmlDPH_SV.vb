@@ -102,11 +102,11 @@ Namespace EcoSun.Win.Pu
 
             ' Only one of the three flags is set to "1". Any other StavSV leaves all three empty.
             Select Case lSuhrnnyVykaz.StavSV
-                Case eSuhrnnyVykazStav.Riadny
+                Case eSuhrnnyVykazStav.Riadne
                     lXml.SetElementValueByParentIndex("druhSV", 0, "riadny", "1")
-                Case eSuhrnnyVykazStav.Opravny
+                Case eSuhrnnyVykazStav.Opravné
                     lXml.SetElementValueByParentIndex("druhSV", 0, "opravny", "1")
-                Case eSuhrnnyVykazStav.Dodatocny
+                Case eSuhrnnyVykazStav.Dodatočné
                     lXml.SetElementValueByParentIndex("druhSV", 0, "dodatocny", "1")
 
             End Select

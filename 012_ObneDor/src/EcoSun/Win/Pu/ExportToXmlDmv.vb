@@ -104,9 +104,9 @@ Public Class ExportToXmlDmv
         PridajVystupRiadok(pVystup, "datumNarodenia", If(lOssVykaz.DatumNarodenia <> Nothing, lOssVykaz.DatumNarodenia.ToString("dd.MM.yyyy"), ""), 2)
 
         pVystup.WriteLine(String.Format("{0}{1}<typDP>", vbTab, vbTab))
-        PridajVystupRiadok(pVystup, "rdp", If(lOssVykaz.DruhPriznania = eDmvDruhPriznania.Riadne, "1", "0"), 3)
-        PridajVystupRiadok(pVystup, "odp", If(lOssVykaz.DruhPriznania = eDmvDruhPriznania.Opravne, "1", "0"), 3)
-        PridajVystupRiadok(pVystup, "ddp", If(lOssVykaz.DruhPriznania = eDmvDruhPriznania.Dodatocne, "1", "0"), 3)
+        PridajVystupRiadok(pVystup, "rdp", If(lOssVykaz.DruhPriznania = eDmvDruhPriznania.Daňové_priznanie, "1", "0"), 3)
+        PridajVystupRiadok(pVystup, "odp", If(lOssVykaz.DruhPriznania = eDmvDruhPriznania.Opravné_daňové_priznanie, "1", "0"), 3)
+        PridajVystupRiadok(pVystup, "ddp", If(lOssVykaz.DruhPriznania = eDmvDruhPriznania.Dodatočné_daňové_priznanie, "1", "0"), 3)
         pVystup.WriteLine(String.Format("{0}{1}</typDP>", vbTab, vbTab))
         pVystup.WriteLine(String.Format("{0}{1}<zdanovacieObdobie>", vbTab, vbTab))
         PridajVystupRiadok(pVystup, "od", lOssVykaz.ObdobieOd.ToString("dd.MM.yyyy"), 3)

@@ -427,10 +427,10 @@ Namespace EcoSun.Win.Pu
             ' The two payment-method check boxes are not bound. They are set once from
             ' S13sposobPlatby when the page is filled. Only Ucet or Poukazka ticks a box, and any
             ' other stored value leaves both cleared.
-            If EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Ucet Then
+            If EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Na_účet Then
                 BChs13ziadamUcet.Checked = True
                 BChs13ziadamPoukazkou.Checked = False
-            ElseIf EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poukazka Then
+            ElseIf EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou Then
                 BChs13ziadamUcet.Checked = False
                 BChs13ziadamPoukazkou.Checked = True
             Else

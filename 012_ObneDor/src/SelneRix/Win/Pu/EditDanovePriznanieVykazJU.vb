@@ -163,15 +163,15 @@ Partial Public Class EditDanovePriznanieVykazJU
         Me.BindXpoCheckEdit(Me.BCs13ZiadamBonusPar33a, "S13VyplatitUroky") ' [S13VyplatitUroky]
         Me.BindXpoCheckEdit(Me.BChs13ziadamPreplatok, "S13VratitPreplatok") ' [S13VratitPreplatok]
         ' 6=ZIADAM UCET 7=Pošta 8=SITO - odteraz sú hodnoty 1-3
-        If EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Ucet Then
+        If EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Na_účet Then
             BChs13ziadamUcet.Checked = True
             BChs13ziadamPoukazkou.Checked = False
             BCs13ZiadamUcetZahranicny.Checked = False
-        ElseIf EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Poukazkou Then
+        ElseIf EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Poštovou_poukážkou Then
             BChs13ziadamUcet.Checked = False
             BChs13ziadamPoukazkou.Checked = True
             BCs13ZiadamUcetZahranicny.Checked = False
-        ElseIf EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.UcetZahranicny Then
+        ElseIf EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Na_účet_v_zahranici Then
             BChs13ziadamUcet.Checked = False
             BChs13ziadamPoukazkou.Checked = False
             BCs13ZiadamUcetZahranicny.Checked = True

@@ -95,19 +95,19 @@ Partial Public Class EditDanovePriznanieVykazJU_2024
 
             ' At most one payment method box ends up checked. A value outside Poukazkou, Ucet and
             ' UcetZahranicny leaves all three unchecked.
-            If EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Poukazkou then
+            If EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Poštovou_poukážkou then
                 BChs13ziadamPoukazkou.Checked = true
                 BChs13ziadamUcet.Checked = False
                 BCs13ZiadamUcetZahranicny.Checked = False
 
 
-            ElseIf EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Ucet then
+            ElseIf EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Na_účet then
                 BChs13ziadamPoukazkou.Checked = False
                 BChs13ziadamUcet.Checked = True
                 BCs13ZiadamUcetZahranicny.Checked = False
 
 
-            ElseIf EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.UcetZahranicny Then
+            ElseIf EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Na_účet_v_zahranici Then
                 BChs13ziadamPoukazkou.Checked = False
                 BChs13ziadamUcet.Checked = False
                 BCs13ZiadamUcetZahranicny.Checked = True
@@ -133,19 +133,19 @@ Partial Public Class EditDanovePriznanieVykazJU_2024
 
         ' The return type boxes follow the same rule. Riadne, Opravne and Dodatocne each check
         ' exactly one box, and any other value checks none.
-        If EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.Riadne Then
+        If EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.Daňové_priznanie Then
 
             BCheckEditDruhDP1.Checked = True
             BCheckEditDruhDPopr.Checked = False
             BCheckEditDruhDPdod.Checked = False
 
-        ElseIf EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.Opravne Then
+        ElseIf EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.Opravné_daňové_priznanie Then
 
             BCheckEditDruhDP1.Checked = False
             BCheckEditDruhDPopr.Checked = True
             BCheckEditDruhDPdod.Checked = False
 
-        ElseIf EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.Dodatocne Then
+        ElseIf EditObjectDP.DruhDanovehoPriznania = eDpfoDruhPriznania.Dodatočné_daňové_priznanie Then
 
             BCheckEditDruhDP1.Checked = False
             BCheckEditDruhDPopr.Checked = False

@@ -82,9 +82,9 @@ Public Class ExportToXmlDanovePriznanieJU
         ' Exactly one of rdp, odp and ddp gets "1" when DruhDanovehoPriznania is Riadne, Opravne
         ' or Dodatocne. Any other value writes "0" to all three. The three lines are independent,
         ' so their order does not matter.
-        Call Me.lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "rdp", If(lDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.Riadne, "1", "0"))
-        Call Me.lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "odp", If(lDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.Opravne, "1", "0"))
-        Call Me.lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "ddp", If(lDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.Dodatocne, "1", "0"))
+        Call Me.lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "rdp", If(lDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.Daňové_priznanie, "1", "0"))
+        Call Me.lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "odp", If(lDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.Opravné_daňové_priznanie, "1", "0"))
+        Call Me.lXml.SetElementValueByParentPath("//hlavicka/typDP", "typDP", 0, 0, "ddp", If(lDP.DruhDanovehoPriznania = ObneDor.EcoSun.Data.eDpfoDruhPriznania.Dodatočné_daňové_priznanie, "1", "0"))
         ' The rok element always carries the real RokPriznania, even when the template fell back
         ' to dpfob2025. A 2022 return is filled into the 2025 layout with rok "2022", and its file
         ' is named DPFOB_2025.xml.
@@ -693,9 +693,9 @@ Public Class ExportToXmlDanovePriznanieJU
 
         ' As with the return type, at most one of poukazka, ucet and ucetZahranicie is "1", chosen
         ' by S13sposobPlatby. A value outside these three writes "0" to all of them.
-        Call Me.lXml.SetElementValueByParentPath("//telo/danovyPreplatokBonus/sposobPlatby", "sposobPlatby", 0, 0, "poukazka", If(lDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Poukazka, "1", "0"))
-        Call Me.lXml.SetElementValueByParentPath("//telo/danovyPreplatokBonus/sposobPlatby", "sposobPlatby", 0, 0, "ucet", If(lDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Ucet, "1", "0"))
-        Call Me.lXml.SetElementValueByParentPath("//telo/danovyPreplatokBonus/sposobPlatby", "sposobPlatby", 0, 0, "ucetZahranicie", If(lDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.UcetZahranicie, "1", "0"))
+        Call Me.lXml.SetElementValueByParentPath("//telo/danovyPreplatokBonus/sposobPlatby", "sposobPlatby", 0, 0, "poukazka", If(lDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Poštovou_poukážkou, "1", "0"))
+        Call Me.lXml.SetElementValueByParentPath("//telo/danovyPreplatokBonus/sposobPlatby", "sposobPlatby", 0, 0, "ucet", If(lDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Na_účet, "1", "0"))
+        Call Me.lXml.SetElementValueByParentPath("//telo/danovyPreplatokBonus/sposobPlatby", "sposobPlatby", 0, 0, "ucetZahranicie", If(lDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Na_účet_v_zahranici, "1", "0"))
 
         Call Me.lXml.SetElementValueByParentPath("//telo/danovyPreplatokBonus/bankovyUcet", "bankovyUcet", 0, 0, "IBAN", lDP.S13platbaIBAN)
 
