@@ -3,15 +3,6 @@ Partial Public Class EditDanovePriznanieVykaz2022
     Inherits Fw.Win._frmEditDetail
 
     ''' <summary>
-    ''' Typed view of EditObject. CType throws InvalidCastException if EditObject holds any other
-    ''' type, and returns Nothing if EditObject is Nothing.
-    ''' </summary>
-    Public ReadOnly Property EditObjectDP As Data.tDanovePriznanieVykaz
-        Get
-            Return CType(EditObject, Data.tDanovePriznanieVykaz)
-        End Get
-    End Property
-    ''' <summary>
     ''' Binds the page 16 table. Rows 01 to 10 each have a from/to period and three amount columns,
     ''' s02 to s04. Rows 11 and 12 have only one amount each. Control names and property names
     ''' follow the same row and column numbering, so a new row needs both a control and a matching
