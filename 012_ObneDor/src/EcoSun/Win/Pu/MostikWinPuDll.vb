@@ -272,7 +272,7 @@ Namespace EcoSun.Win.Pu
             If lMostikParams.VolaciObjekt Is Nothing Then Exit Sub
             Select Case lMostikParams.VolaciObjekt
                 Case 10 'PU
-                    Dim myGrid As New ObneDor.Fw.Win.GridImportXLSNovy(lAplikaciaWin, New ImportXLSObjectPU(lAplikaciaWin))
+                    Dim myGrid As New ObneDor.EcoSun.Win.GridImportXLSNovy(lAplikaciaWin, New ImportXLSObjectPU(lAplikaciaWin))
                     myGrid.ShowDialog()
                     myGrid.Dispose()
             End Select
