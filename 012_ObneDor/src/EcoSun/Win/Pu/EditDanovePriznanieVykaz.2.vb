@@ -71,7 +71,7 @@ Partial Public Class EditDanovePriznanieVykaz
         ' Otherwise all three refund boxes are cleared.
         If CType(EditObject, tDanovePriznanieVykaz).VratitPreplatok Then
             BChs13ziadamPreplatok.Checked = True
-            If CType(EditObject, tDanovePriznanieVykaz).S13sposobPlatby = eDppoSposobPlatby.PoukazkouStr Then
+            If CType(EditObject, tDanovePriznanieVykaz).S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou Then
                 BChs13ziadamPoukazkou.Checked = True
                 BChs13ziadamUcet.Checked = False
             Else

@@ -394,7 +394,7 @@ Partial Class EditDanovePriznanieVykaz
         ' The two payment-method boxes are not bound here. They are only set from S13sposobPlatby
         ' when the page is filled. Prevod ticks the account box and Poukazka ticks the voucher
         ' box. Any other value clears both, so at most one box starts ticked.
-        If EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Prevod Then
+        If EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Na_účet Then
             BChs13ziadamUcet.Checked = True
             BChs13ziadamPoukazkou.Checked = False
         ElseIf EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou Then

@@ -197,7 +197,7 @@ Partial Public Class EditDanovePriznanieVykaz2022
     ''' </summary>
     Private Sub EditUctZav_BeforeEditObjectSave() Handles Me.BeforeEditObjectSave
         If BChs13ziadamUcet.Checked Then
-            EditObjectDP.S13sposobPlatby = Data.eDppoSposobPlatby.Prevod
+            EditObjectDP.S13sposobPlatby = Data.eDppoSposobPlatby.Na_účet
         ElseIf BChs13ziadamPoukazkou.Checked Then
             EditObjectDP.S13sposobPlatby = Data.eDppoSposobPlatby.Poukazke
         Else

@@ -77,7 +77,7 @@ Public Class EditUctZavDefiniciaDetail
         Dim obj As tUctZavDefiniciaDetail = CType(Me.EditObject, tUctZavDefiniciaDetail)
         ' Fields are only ever hidden here, never shown again, so for the Default statement type
         ' they stay hidden while the form is open.
-        If obj.Riadok.Definicia.DruhVykazu = eDruhVykazu.Default Then
+        If obj.Riadok.Definicia.DruhVykazu = eDruhVykazu.UctZav Then
             Me.layManualne.ContentVisible = False
             Me.layNapocet.ContentVisible = False
             Me.LayPercento.ContentVisible = False
