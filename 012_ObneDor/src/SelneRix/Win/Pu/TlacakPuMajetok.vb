@@ -3,12 +3,11 @@ Imports ObneDor.SelneRix.Data
 Imports DevExpress.Data.ExpressionEditor
 Imports ObneDor.Fw.Data
 
-Namespace SelneRix.Win.Pu
+Namespace EcoSun.Win.Pu
 
     Partial Public Class TlacakPuMajetok
         Inherits TlacakSelneRix
 
-        Friend WithEvents EditZahrnutVyradenyMajetok As ObneDor.Fw.Win.bCheckEdit
 
         Private Function DajZoznamMajetku(datumOd As Date, datumDo As Date, vybraneHS As List(Of Object), vybraneSkupiny As List(Of Object), vybraneUcty As List(Of Object), vybraneKategorie As List(Of Object)) As List(Of tOdpisovanyMajetok)
             Dim zoznamMajetku As New List(Of tOdpisovanyMajetok)
