@@ -7,7 +7,7 @@ Imports ObneDor.Fw.Data
 Imports DevExpress.XtraEditors
 Imports DevExpress.Xpo
 
-Namespace SelneRix.Win.Melvavel
+Namespace EcoSun.Win.Melvavel
 Partial Public Class EditMelvavelOsoba
     Inherits ObneDor.Fw.Win._frmEditDetail
 

@@ -7,7 +7,7 @@ Imports DevExpress.XtraScheduler
 Imports DevExpress.XtraScheduler.UI
 
 
-Namespace SelneRix.Win.Melvavel
+Namespace EcoSun.Win.Melvavel
 Partial Public Class EditMelvavelPlanKazualia
     Inherits ObneDor.Fw.Win._frmEditDetail
 

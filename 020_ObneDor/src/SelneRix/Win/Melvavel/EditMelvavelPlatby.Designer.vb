@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Melvavel
+Namespace EcoSun.Win.Melvavel
 Partial Class EditMelvavelPlatby
     Inherits ObneDor.Fw.Win._frmEditDetail
 

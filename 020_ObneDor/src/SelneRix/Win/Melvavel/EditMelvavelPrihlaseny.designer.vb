@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Melvavel
+Namespace EcoSun.Win.Melvavel
 
 Partial Class EditMelvavelPrihlaseny
     Inherits ObneDor.Fw.Win._frmEditDetail

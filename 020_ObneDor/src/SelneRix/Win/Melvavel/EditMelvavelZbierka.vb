@@ -5,7 +5,7 @@ Imports ObneDor.fw.base
 Imports ObneDor.fw.data
 Imports ObneDor.fw.win
 
-Namespace SelneRix.Win.Melvavel
+Namespace EcoSun.Win.Melvavel
 
 Partial Public Class EditMelvavelZbierka
     Inherits ObneDor.fw.win._frmEditDetail

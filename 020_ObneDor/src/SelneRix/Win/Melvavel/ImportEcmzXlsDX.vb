@@ -10,7 +10,7 @@ Imports System.Text.RegularExpressions
 Imports System.Globalization
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Melvavel
+Namespace EcoSun.Win.Melvavel
     Partial Class ImportEcmzXls
         Inherits ImportXlsDX
 

@@ -9,7 +9,7 @@ Imports ObneDor.SelneRix.Win.Melvavel
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
-Namespace SelneRix.Win.Melvavel
+Namespace EcoSun.Win.Melvavel
 Partial Public Class EditMelvavelSobas
     Inherits ObneDor.Fw.Win._frmEditDetail
 
