@@ -73,7 +73,7 @@ Public Class MostikWinMelvavelDll
         End Select
     End Sub
 
-    Overrides Sub SpustiTlacak(lAplikaciaWin As AplikaciaWin, kohoRozbalit As Integer, lodkazPanelu As uPanelGrid, lparamPreTlacak As paramPreTlacak)
+    Overrides Sub SpustiTlacak(lAplikaciaWin As AplikaciaWin, kohoRozbalit As Integer, lodkazPanelu As uPanelGrid, lparamPreTlacak As paramPreTlacak, VynutenyTypAplikacie As eAplikaciaTyp)
         Dim p1 As TlacakParametreEcoSun = New TlacakParametreEcoSun(lodkazPanelu, lAplikaciaWin)
         ' lparamPreTlacak may be Nothing (option 2 passes Nothing), so AkuVlastnuZostavu is only
         ' read when it is set.
