@@ -11,4 +11,5 @@ Public Enum eAplikaciaTypEcosun
     JuDll = Global.ObneDor.Fw.Base.eAplikaciaTyp.Ju
     VtzDll = Global.ObneDor.Fw.Base.eAplikaciaTyp.Vtz
     FenrevelDll = Global.ObneDor.Fw.Base.eAplikaciaTyp.Fenrevel
+    MelvavelDll = Global.ObneDor.Fw.Base.eAplikaciaTyp.Melvavel
 End Enum

@@ -47,6 +47,7 @@ Public Class MostikyDataMain
         Mostiky.Add(eAplikaciaTypEcosun.EscDll, New EcoSun.Data.Esc.MostikDataEscDll)
         Mostiky.Add(eAplikaciaTypEcosun.PuDll, New EcoSun.Data.Pu.MostikDataPuDll)
         Mostiky.Add(eAplikaciaTypEcosun.FenrevelDll, New EcoSun.Data.Fenrevel.MostikDataFenrevelDll)
+        Mostiky.Add(eAplikaciaTypEcosun.MelvavelDll, New EcoSun.Data.Melvavel.MostikDataMelvavelDll)
     End Sub
 
     Public Shared ReadOnly Property Instance As MostikyDataMain
@@ -96,6 +97,7 @@ Public Class MostikyWinMain
         Mostiky.Add(eAplikaciaTypEcosun.PuDll, New EcoSun.Win.Pu.MostikWinPuDll)
         Mostiky.Add(eAplikaciaTypEcosun.JuDll, New EcoSun.Win.Pu.MostikWinJuDll)
         Mostiky.Add(eAplikaciaTypEcosun.FenrevelDll, New EcoSun.Win.Fenrevel.MostikWinFenrevelDll)
+        Mostiky.Add(eAplikaciaTypEcosun.MelvavelDll, New EcoSun.Win.Melvavel.MostikWinMelvavelDll)
     End Sub
 
     Public Shared ReadOnly Property Instance As MostikyWinMain
