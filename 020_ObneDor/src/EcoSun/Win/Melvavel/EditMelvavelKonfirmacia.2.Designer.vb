@@ -5,7 +5,7 @@ Partial Class EditMelvavelKonfirmacia
     Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
     Private WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
     Friend WithEvents BLayoutControl2 As ObneDor.Fw.Win.bLayoutControl
-    Friend WithEvents UPanelGridFileEcoSun1 As ObneDor.EcoSun.Win.Melvavel.uPanelGridFileEcoSun
+    Friend WithEvents UPanelGridFileEcoSun1 As ObneDor.SelneRix.Win.uPanelGridFileSelneRix
     Friend WithEvents BSearchLookUpEditMestoKrstu As ObneDor.Fw.Win.bSearchLookUpEditXno
     Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents BDateEditDatumKrstu As ObneDor.Fw.Win.bDateEdit

@@ -15,7 +15,7 @@ Partial Class EditMelvavelKonfirmacia
         Me.UPanelInfoArchiv1 = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoArchiv()
         Me.UPanelInfoPlan1 = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoPlan()
         Me.BTextEditChramKonfirmacie = New ObneDor.Fw.Win.bTextEdit()
-        Me.UPanelGridFileEcoSun1 = New ObneDor.EcoSun.Win.Melvavel.uPanelGridFileEcoSun()
+        Me.UPanelGridFileEcoSun1 = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
         Me.BSearchLookUpEditMestoKrstu = New ObneDor.Fw.Win.bSearchLookUpEditXno()
         Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.BDateEditDatumKrstu = New ObneDor.Fw.Win.bDateEdit()

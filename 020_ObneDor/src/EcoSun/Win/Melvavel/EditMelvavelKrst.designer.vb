@@ -14,7 +14,7 @@ Partial Class EditMelvavelKrst
         Me.UPanelInfoArchiv1 = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoArchiv()
         Me.UPanelInfoPlan1 = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoPlan()
         Me.BTextEditChramKrstu = New ObneDor.Fw.Win.bTextEdit()
-        Me.UPanelGridFileEcoSun1 = New ObneDor.EcoSun.Win.Melvavel.uPanelGridFileEcoSun()
+        Me.UPanelGridFileEcoSun1 = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.UPnaleInfoAdresaKrstnyRodic3Trvala = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoAdresa()
         Me.UPnaleInfoKrstnyRodic3 = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoOsoba()

@@ -11,7 +11,7 @@ Partial Class EditMelvavelPlanKazualia
         Dim SerializableAppearanceObject2 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
         Dim SerializableAppearanceObject3 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridFileEcoSun1 = New ObneDor.EcoSun.Win.Melvavel.uPanelGridFileEcoSun()
+        Me.UPanelGridFileEcoSun1 = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BCheckEditKalendar = New ObneDor.Fw.Win.bCheckEdit()
         Me.BSearchLookUpEditXnoOsoba = New ObneDor.Fw.Win.bSearchLookUpEditXno()

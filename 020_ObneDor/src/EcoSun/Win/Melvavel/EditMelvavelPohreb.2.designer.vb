@@ -18,7 +18,7 @@ Partial Class EditMelvavelPohreb
         Me.UPanelInfoArchiv1 = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoArchiv()
         Me.UPanelInfoPlan2 = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoPlan()
         Me.BTextEditChramPohrebu = New ObneDor.Fw.Win.bTextEdit()
-        Me.UPanelGridFileEcoSun1 = New ObneDor.EcoSun.Win.Melvavel.uPanelGridFileEcoSun()
+        Me.UPanelGridFileEcoSun1 = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BSearchLookUpEditMiestoKonfirm = New ObneDor.Fw.Win.bSearchLookUpEditXno()
         Me.GridView5 = New DevExpress.XtraGrid.Views.Grid.GridView()

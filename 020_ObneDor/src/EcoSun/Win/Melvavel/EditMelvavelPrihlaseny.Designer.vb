@@ -24,7 +24,7 @@ Partial Class EditMelvavelPrihlaseny
     Friend WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
     Friend WithEvents BLayoutControl2 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents UPanelInfoArchiv1 As ObneDor.EcoSun.Win.Melvavel.uPanelInfoArchiv
-    Friend WithEvents UPanelGridFileEcoSun1 As ObneDor.EcoSun.Win.uPanelGridFileEcoSun
+    Friend WithEvents UPanelGridFileSelneRix1 As ObneDor.SelneRix.Win.uPanelGridFileSelneRix
     Friend WithEvents BLookUpEditXpcPovodnaCirkZbor As ObneDor.Fw.Win.bLookUpEditXpc
     Friend WithEvents BEnumGridLookUpEditStav As ObneDor.Fw.Win.bImageComboBoxEdit
     Friend WithEvents BDateEditDatumPrihlasenia As ObneDor.Fw.Win.bDateEdit

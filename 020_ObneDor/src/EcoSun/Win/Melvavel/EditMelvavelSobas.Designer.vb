@@ -19,7 +19,7 @@ Partial Class EditMelvavelSobas
         Me.MemoEdit1PoznamkaZenich = New DevExpress.XtraEditors.MemoEdit()
         Me.UPanelInfoPlan1 = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoPlan()
         Me.BTextEditChramSobasa = New ObneDor.Fw.Win.bTextEdit()
-        Me.UPanelGridFileEcoSun1 = New ObneDor.EcoSun.Win.Melvavel.uPanelGridFileEcoSun()
+        Me.UPanelGridFileEcoSun1 = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BLookUpEditXpcDohodoPriezDeti = New ObneDor.Fw.Win.bLookUpEditXpc()
         Me.BLookUpEditXpcDohodVierovyzDeti = New ObneDor.Fw.Win.bLookUpEditXpc()

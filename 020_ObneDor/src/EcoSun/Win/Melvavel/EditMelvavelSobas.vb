@@ -99,7 +99,7 @@ Partial Public Class EditMelvavelSobas
     Friend WithEvents BLookUpEditXpcDohodVierovyzDeti As ObneDor.Fw.Win.bLookUpEditXpc
     Friend WithEvents BLookUpEditXpcDohodoPriezDeti As ObneDor.Fw.Win.bLookUpEditXpc
     Friend WithEvents LayoutControlGroup32 As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents UPanelGridFileEcoSun1 As ObneDor.EcoSun.Win.uPanelGridFileEcoSun
+    Friend WithEvents UPanelGridFileEcoSun1 As ObneDor.SelneRix.Win.uPanelGridFileSelneRix
     Friend WithEvents LayoutControlItem84 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem6 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem14 As DevExpress.XtraLayout.LayoutControlItem
@@ -115,7 +115,7 @@ Partial Public Class EditMelvavelSobas
     Friend WithEvents SplitterItem1 As DevExpress.XtraLayout.SplitterItem
     Friend WithEvents BTextEditChramSobasa As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents LayoutControlItem85 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents UPanelInfoPlan1 As ObneDor.EcoSun.Win.uPanelInfoPlan
+    Friend WithEvents UPanelInfoPlan1 As ObneDor.EcoSun.Win.Melvavel.uPanelInfoPlan
     Friend WithEvents LayoutControlItem86 As DevExpress.XtraLayout.LayoutControlItem
     ''' <summary>
     ''' These two editors are declared as plain DevExpress MemoEdit rather than as the
@@ -126,7 +126,7 @@ Partial Public Class EditMelvavelSobas
     Friend WithEvents MemoEdit1PoznamkaZenich As DevExpress.XtraEditors.MemoEdit
     Friend WithEvents LayoutControlItem87 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem88 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents UPanelInfoArchiv1 As ObneDor.EcoSun.Win.uPanelInfoArchiv
+    Friend WithEvents UPanelInfoArchiv1 As ObneDor.EcoSun.Win.Melvavel.uPanelInfoArchiv
     Friend WithEvents LayoutControlItem89 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents BDateEditDatumUdeleniaDispecuNevesty As ObneDor.Fw.Win.bDateEdit
     Friend WithEvents LayoutControlItem90 As DevExpress.XtraLayout.LayoutControlItem

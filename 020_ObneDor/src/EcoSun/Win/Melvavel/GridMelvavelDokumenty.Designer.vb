@@ -24,7 +24,7 @@ Partial Class GridMelvavelDokumenty
 		Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridMelvavelDokumenty))
 		Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
 		Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-		Me.PanelGridFileDokumenty = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+		Me.PanelGridFileDokumenty = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
 		Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
 		Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
 		CType(Me.RepositoryItemComboBoxVyber, System.ComponentModel.ISupportInitialize).BeginInit()

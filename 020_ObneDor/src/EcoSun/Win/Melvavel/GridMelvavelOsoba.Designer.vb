@@ -33,7 +33,7 @@ Partial Class GridMelvavelOsoba
         Me.UPanelGridPohreb = New Fw.Win.uPanelGrid()
         Me.RtFpanelPoznamka = New ObneDor.Fw.Win.RTFpanel()
         Me.UPanelGridCisla = New ObneDor.EcoSun.Win.Melvavel.uPanelGridCislo()
-        Me.PanelGridPrilohy = New ObneDor.EcoSun.Win.Melvavel.uPanelGridFileEcoSun()
+        Me.PanelGridPrilohy = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.uPanelGridAdresy = New ObneDor.EcoSun.Win.Melvavel.uPanelGridAdresa()
         Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()

@@ -26,7 +26,7 @@ Partial Class GridZbierky
         Me.UPanelGridPlatby = New ObneDor.Fw.Win.uPanelGrid()
         Me.RtFpanelPoznamka = New ObneDor.Fw.Win.RTFpanel()
         Me.uPanelGridZbierky = New ObneDor.EcoSun.Win.Melvavel.uPanelGridMelvavelSumare()
-        Me.PanelGridPrilohy = New ObneDor.EcoSun.Win.uPanelGridFileEcoSun()
+        Me.PanelGridPrilohy = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()

@@ -24,7 +24,7 @@ Partial Class EditMelvavelVystupeny
         Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BLayoutControl2 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelInfoArchiv1 = New ObneDor.SelneRix.Win.Melvavel.uPanelInfoArchiv()
+        Me.UPanelInfoArchiv1 = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoArchiv()
         Me.UPanelGridFileSelneRix1 = New ObneDor.SelneRix.Win.Melvavel.uPanelGridFileSelneRix()
         Me.BLookUpEditXpcCirkZbor = New ObneDor.Fw.Win.bLookUpEditXpc()
         Me.BDateEditDatumVystupenia = New ObneDor.Fw.Win.bDateEdit()
@@ -37,9 +37,9 @@ Partial Class EditMelvavelVystupeny
         Me.BTextEditMiestoNarodenia = New ObneDor.Fw.Win.bTextEdit()
         Me.BTextEditDatumNarodenia = New ObneDor.Fw.Win.bTextEdit()
         Me.BTextEditDieta = New ObneDor.Fw.Win.bTextEdit()
-        Me.UPnaleInfoAdresaOsobyPrechod = New ObneDor.SelneRix.Win.Melvavel.uPanelInfoAdresa()
-        Me.UPnaleInfoAdresaOsobyTrvala = New ObneDor.SelneRix.Win.Melvavel.uPanelInfoAdresa()
-        Me.UPnaleInfoDieta = New ObneDor.SelneRix.Win.Melvavel.uPanelInfoOsoba()
+        Me.UPnaleInfoAdresaOsobyPrechod = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoAdresa()
+        Me.UPnaleInfoAdresaOsobyTrvala = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoAdresa()
+        Me.UPnaleInfoDieta = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoOsoba()
         Me.BSearchLookUpEditZapisal = New ObneDor.Fw.Win.bSearchLookUpEditXno()
         Me.GridView8 = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.BDateEditDatumzapisu = New ObneDor.Fw.Win.bDateEdit()
@@ -1056,7 +1056,7 @@ Partial Class EditMelvavelVystupeny
     Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
     Private WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
     Friend WithEvents BLayoutControl2 As ObneDor.Fw.Win.bLayoutControl
-    Friend WithEvents UPanelInfoArchiv1 As ObneDor.SelneRix.Win.Melvavel.uPanelInfoArchiv
+    Friend WithEvents UPanelInfoArchiv1 As ObneDor.EcoSun.Win.Melvavel.uPanelInfoArchiv
     Friend WithEvents UPanelGridFileSelneRix1 As ObneDor.SelneRix.Win.Melvavel.uPanelGridFileSelneRix
     Friend WithEvents BLookUpEditXpcCirkZbor As ObneDor.Fw.Win.bLookUpEditXpc
     Friend WithEvents BDateEditDatumVystupenia As ObneDor.Fw.Win.bDateEdit
@@ -1069,9 +1069,9 @@ Partial Class EditMelvavelVystupeny
     Friend WithEvents BTextEditMiestoNarodenia As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents BTextEditDatumNarodenia As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents BTextEditDieta As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents UPnaleInfoAdresaOsobyPrechod As ObneDor.SelneRix.Win.Melvavel.uPanelInfoAdresa
-    Friend WithEvents UPnaleInfoAdresaOsobyTrvala As ObneDor.SelneRix.Win.Melvavel.uPanelInfoAdresa
-    Friend WithEvents UPnaleInfoDieta As ObneDor.SelneRix.Win.Melvavel.uPanelInfoOsoba
+    Friend WithEvents UPnaleInfoAdresaOsobyPrechod As ObneDor.EcoSun.Win.Melvavel.uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoAdresaOsobyTrvala As ObneDor.EcoSun.Win.Melvavel.uPanelInfoAdresa
+    Friend WithEvents UPnaleInfoDieta As ObneDor.EcoSun.Win.Melvavel.uPanelInfoOsoba
     Friend WithEvents BSearchLookUpEditZapisal As ObneDor.Fw.Win.bSearchLookUpEditXno
     Friend WithEvents GridView8 As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents BDateEditDatumzapisu As ObneDor.Fw.Win.bDateEdit

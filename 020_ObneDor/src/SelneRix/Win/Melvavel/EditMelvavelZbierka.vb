@@ -10,42 +10,6 @@ Namespace EcoSun.Win.Melvavel
 Partial Public Class EditMelvavelZbierka
     Inherits ObneDor.fw.win._frmEditDetail
 
-    Friend WithEvents BCheckEditPovinnaPLatba As ObneDor.fw.win.bCheckEdit
-    Friend WithEvents BTextEditZaRok As ObneDor.fw.win.bTextEdit
-    Friend WithEvents BDateEditDatPovinnZaplat As ObneDor.fw.win.bDateEdit
-    Friend WithEvents UPanelGridFileSelneRix1 As uPanelGridFileSelneRix
-    Friend WithEvents BDateEditDatumPoslPlatby As ObneDor.fw.win.bDateEdit
-    Friend WithEvents bDateEditDatVytvZbierky As ObneDor.fw.win.bDateEdit
-    Friend WithEvents BSearchLookUpEditZapisal As ObneDor.fw.win.bSearchLookUpEditXno
-    Friend WithEvents BDateEditDatumzapisu As ObneDor.fw.win.bDateEdit
-    Friend WithEvents BTextEditRok As ObneDor.fw.win.bTextEdit
-    Friend WithEvents BSearchLookUpEditKnaz As ObneDor.fw.win.bSearchLookUpEditXno
-    Friend WithEvents BTextEditIDCislo As ObneDor.fw.win.bTextEdit
-    Friend WithEvents BLookUpEditXpcCirkZbor As ObneDor.fw.win.bLookUpEditXpc
-    Friend WithEvents RtFpanelPoznamka As ObneDor.fw.win.RTFpanel
-    Friend WithEvents BCalcEditVyskaPlatby As ObneDor.fw.win.bCalcEdit
-    Friend WithEvents BCalcEditZaplatenaSuma As ObneDor.fw.win.bCalcEdit
-    Friend WithEvents BEnumGridLookUpEditTypPLatby As ObneDor.fw.win.bImageComboBoxEdit
-    Friend WithEvents BTextEditPopis As ObneDor.fw.win.bTextEdit
-    Friend WithEvents BTextEditNazov As ObneDor.fw.win.bTextEdit
-    Friend WithEvents BTextEditPocPlatiacich As ObneDor.fw.win.bTextEdit
-    Friend WithEvents BTextEditPoczaZaPlat As ObneDor.fw.win.bTextEdit
-    Friend WithEvents BCalcEditPozadSuma As ObneDor.fw.win.bCalcEdit
-    Friend WithEvents BCheckEditUzGeneroval As ObneDor.fw.win.bCheckEdit
-    Friend WithEvents BCalcEditChybajuca As ObneDor.fw.win.bCalcEdit
-    Friend WithEvents LayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents LayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents LayoutControlItem27 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents EmptySpaceItem8 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents BTextEditPocPlatiacich1 As ObneDor.fw.win.bTextEdit
-    Friend WithEvents LayoutControlItem28 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BTextEditVekovaHranica As ObneDor.fw.win.bTextEdit
-    Friend WithEvents LayoutControlItem30 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BCalcEditVyskaPlatby1 As ObneDor.fw.win.bCalcEdit
-    Friend WithEvents LayoutControlItem31 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents EmptySpaceItem7 As DevExpress.XtraLayout.EmptySpaceItem
 
 #Region "********************************************* Init Object Interface **********************************"
 
@@ -62,7 +26,6 @@ Partial Public Class EditMelvavelZbierka
 
 #Region "********************************************* Init default *************************************"
 
-    Dim luPanelInfoParametre As uPanelInfoParametre
 
     ''' <summary>
     ''' This constructor does not call InitProperties, so no fields are bound.
@@ -113,7 +76,7 @@ Partial Public Class EditMelvavelZbierka
         BindSearchLookUpEdit(BSearchLookUpEditKnaz, "CeleMeno", luPanelInfoParametre.lServerCollectionKnazi, "Knaz!", New String() {"Priezvisko", "Meno", "DatumNarodenia", "PostovaAdresa.CelaAdresa"})
         bindSearchLookUpEdit(BSearchLookUpEditZapisal, "CeleMeno", luPanelInfoParametre.lServerCollectionZapisal, "Zapisal!", New String() {"Priezvisko", "Meno", "DatumNarodenia", "PostovaAdresa.CelaAdresa"})
 
-        UPanelGridFileSelneRix1.InitAsChildEdit(EditObject, "Prilohy", Nothing, AplikaciaWin, True, Nothing, True)
+        UPanelGridFileEcoSun1.InitAsChildEdit(EditObject, "Prilohy", Nothing, AplikaciaWin, True, Nothing, True)
 
         InitPanels()
         'udalosti progaresu
