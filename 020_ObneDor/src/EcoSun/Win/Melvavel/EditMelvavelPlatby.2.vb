@@ -89,7 +89,7 @@ Partial Public Class EditMelvavelPlatby : Inherits _frmEditDetail
 
         ' Attachments are edited as a child collection of the record's "Prilohy" property. This
         ' call runs after the bindings above, and InitPanels runs last.
-        Me.UPanelGridFileEcoSun1.InitAsChildEdit(Me.EditObject, "Prilohy", Nothing, Me.AplikaciaWin, True)
+        Me.UPanelGridFileSelneRix1.InitAsChildEdit(Me.EditObject, "Prilohy", Nothing, Me.AplikaciaWin, True)
         Me.InitPanels()
     End Sub
 

@@ -10,7 +10,7 @@ Partial Class EditMelvavelPlatby
     Friend WithEvents BCheckEditPovinnaPLatba As ObneDor.Fw.Win.bCheckEdit
     Friend WithEvents BTextEditZaRok As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents BDateEditDatPovinnZaplat As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents UPanelGridFileEcoSun1 As uPanelGridFileEcoSun
+    Friend WithEvents UPanelGridFileSelneRix1 As uPanelGridFileEcoSun
     Friend WithEvents BDateEditDatumZaplatenia As ObneDor.Fw.Win.bDateEdit
     Friend WithEvents bDateEditDatVytvPlatby As ObneDor.Fw.Win.bDateEdit
     Friend WithEvents BTextEditCeleMelvavelMeno As ObneDor.Fw.Win.bTextEdit

@@ -12,24 +12,13 @@ Partial Public Class EditMelvavelPlanKazualia
     Inherits ObneDor.Fw.Win._frmEditDetail
 
 
-    Public control As SchedulerControl
-    Public controller As AppointmentFormController
-    Public Kalendar As eKalendar
 
-    Friend WithEvents bTextEditMiesto As ObneDor.Fw.Win.bTextEdit
 
-    Friend WithEvents edLabel As DevExpress.XtraScheduler.UI.AppointmentLabelEdit
-    Friend WithEvents edStatus As DevExpress.XtraScheduler.UI.AppointmentStatusEdit
 
-    Friend WithEvents BMemoEditPopisSchodzky As ObneDor.Fw.Win.bMemoEdit
 
-    Friend WithEvents BCheckEditCelodenna As ObneDor.Fw.Win.bCheckEdit
 
-    Friend WithEvents BEnumGridLookUpEditTypKazualie As ObneDor.Fw.Win.bImageComboBoxEdit
 
-    Friend WithEvents BSearchLookUpEditXnoOsoba As ObneDor.Fw.Win.bSearchLookUpEditXno
 
-    Friend WithEvents BCheckEditKalendar As ObneDor.Fw.Win.bCheckEdit
 
     ''' <summary>
     ''' Validates the ceremony type, the person and the record type, saves the plan, then creates or
