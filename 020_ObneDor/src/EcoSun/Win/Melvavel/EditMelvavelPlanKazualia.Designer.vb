@@ -23,7 +23,7 @@ Partial Class EditMelvavelPlanKazualia
         Me.BGridLookUpEditNadProjekt = New ObneDor.Fw.Win.bGridLookUpEditXno()
         Me.GridView4 = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.BTextEditTag1 = New ObneDor.Fw.Win.bTextEdit()
-        Me.UPanelListViewUcastnici1 = New ObneDor.EcoSun.Win.Melvavel.uPanelListViewUcastnici()
+        Me.UPanelListViewUcastnici1 = New ObneDor.EcoSun.Win.uPanelListViewUcastnici()
         Me.BSimpleButtonDalsiKrok = New ObneDor.Fw.Win.bSimpleButton()
         Me.BTextEditTag = New ObneDor.Fw.Win.bTextEdit()
         Me.BLookUpKat3 = New ObneDor.Fw.Win.bLookUpEditXpc()

@@ -35,7 +35,7 @@ Public Class GridMelvavelKonfirmacie
             mCursor = Cursor.Current
             Cursor.Current = Cursors.WaitCursor
             ' potlačíme vykreslovanie parent formulara
-            ObneDor.Fw.Win.ModuleSuspendDrawing.SuspendDrawing(Me)
+            ObneDor.EcoSun.Win.ModuleSuspendDrawing.SuspendDrawing(Me)
             Dim Uow As New Data.UnitOfWorkEcoSun(Me.AplikaciaData)
             Dim SourceKazual As New Fw.Data.XPServerCollectionSourceSun(Uow, GetType(Data.Melvavel.tMelvavelKonfirmacia))
             ' The edit form type must handle the tMelvavelKonfirmacia records supplied by the source
@@ -43,7 +43,7 @@ Public Class GridMelvavelKonfirmacie
             Me.uPanelGridKazualia.InitAsParent(SourceKazual, GetType(EditMelvavelKonfirmacia), MyBase.AplikaciaWin, False, False)
             Cursor.Current = mCursor
             ' povolime vykreslovanie parent formulara
-            ObneDor.Fw.Win.ModuleSuspendDrawing.ResumeDrawing(Me)
+            ObneDor.EcoSun.Win.ModuleSuspendDrawing.ResumeDrawing(Me)
         End If
 
     End Sub 'GridOsoba_Load

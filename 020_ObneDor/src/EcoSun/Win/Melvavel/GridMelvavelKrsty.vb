@@ -35,14 +35,14 @@ Public Class GridMelvavelKrsty
             mCursor = Cursor.Current
             Cursor.Current = Cursors.WaitCursor
             ' potlačíme vykreslovanie parent formulara
-            ObneDor.Fw.Win.ModuleSuspendDrawing.SuspendDrawing(Me)
+            ObneDor.EcoSun.Win.ModuleSuspendDrawing.SuspendDrawing(Me)
             Dim Uow As New Data.UnitOfWorkEcoSun(Me.AplikaciaData)
             Dim SourceKazual As New Fw.Data.XPServerCollectionSourceSun(Uow, GetType(Data.Melvavel.tMelvavelKrst))
             ' The edit form type must handle the tMelvavelKrst records supplied by the source above.
             Me.uPanelGridKazualia.InitAsParent(SourceKazual, GetType(EditMelvavelKrst), MyBase.AplikaciaWin, False, False)
             Cursor.Current = mCursor
             ' povolime vykreslovanie parent formulara
-            ObneDor.Fw.Win.ModuleSuspendDrawing.ResumeDrawing(Me)
+            ObneDor.EcoSun.Win.ModuleSuspendDrawing.ResumeDrawing(Me)
         End If
 
     End Sub 'GridOsoba_Load

@@ -32,10 +32,10 @@ Partial Class GridMelvavelOsoba
         Me.UPanelGridprihlasený = New Fw.Win.uPanelGrid()
         Me.UPanelGridPohreb = New Fw.Win.uPanelGrid()
         Me.RtFpanelPoznamka = New ObneDor.Fw.Win.RTFpanel()
-        Me.UPanelGridCisla = New ObneDor.EcoSun.Win.Melvavel.uPanelGridCislo()
+        Me.UPanelGridCisla = New ObneDor.EcoSun.Win.uPanelGridCislo()
         Me.PanelGridPrilohy = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
-        Me.uPanelGridAdresy = New ObneDor.EcoSun.Win.Melvavel.uPanelGridAdresa()
+        Me.uPanelGridAdresy = New ObneDor.EcoSun.Win.uPanelGridAdresa()
         Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()
         Me.LayoutControlGroup4 = New DevExpress.XtraLayout.LayoutControlGroup()
@@ -69,7 +69,7 @@ Partial Class GridMelvavelOsoba
         Me.UPanelGridKonfirmacia = New ObneDor.EcoSun.Win.Melvavel.uPanelGridMelvavelKonfirmacie()
         Me.UPanelGridKrst = New ObneDor.EcoSun.Win.Melvavel.uPanelGridMelvavelKrsty()
         Me.UPanelGridDeti = New ObneDor.EcoSun.Win.Melvavel.uPanelGridMelvavelDeti()
-        Me.uPanelGridOsoby = New ObneDor.EcoSun.Win.Melvavel.uPanelGridMelvavelOsoby()
+        Me.uPanelGridOsoby = New ObneDor.SelneRix.Win.Melvavel.uPanelGridMelvavelOsoby()
         Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
         Me.LayoutControlItem3 = New DevExpress.XtraLayout.LayoutControlItem()
         Me.LayoutControlItem4 = New DevExpress.XtraLayout.LayoutControlItem()
@@ -849,9 +849,9 @@ Partial Class GridMelvavelOsoba
     Friend WithEvents SplitterItem1 As DevExpress.XtraLayout.SplitterItem
     Friend WithEvents PanelGridPrilohy As uPanelGridFileEcoSun
     Friend WithEvents LayoutControlGroup8 As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents UPanelGridCisla As ObneDor.EcoSun.Win.Melvavel.uPanelGridCislo
+    Friend WithEvents UPanelGridCisla As ObneDor.EcoSun.Win.uPanelGridCislo
     Friend WithEvents LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents uPanelGridOsoby As ObneDor.EcoSun.Win.Melvavel.uPanelGridMelvavelOsoby
+    Friend WithEvents uPanelGridOsoby As ObneDor.SelneRix.Win.Melvavel.uPanelGridMelvavelOsoby
     Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlGroup4 As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents LayoutControlGroup5 As DevExpress.XtraLayout.LayoutControlGroup

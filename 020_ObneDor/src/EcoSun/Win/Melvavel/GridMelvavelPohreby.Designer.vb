@@ -23,7 +23,7 @@ Partial Class GridMelvavelPohreby
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridMelvavelPohreby))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.uPanelGridKazualia = New ObneDor.EcoSun.Win.Melvavel.uPanelGridMelvavelPohreby()
+        Me.uPanelGridKazualia = New ObneDor.SelneRix.Win.Melvavel.uPanelGridMelvavelPohreby()
         Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.SplitterItem1 = New DevExpress.XtraLayout.SplitterItem()
         Me.LayoutControlItem7 = New DevExpress.XtraLayout.LayoutControlItem()
@@ -121,7 +121,7 @@ Partial Class GridMelvavelPohreby
     Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents SplitterItem1 As DevExpress.XtraLayout.SplitterItem
-    Friend WithEvents uPanelGridKazualia As ObneDor.EcoSun.Win.Melvavel.uPanelGridMelvavelPohreby
+    Friend WithEvents uPanelGridKazualia As ObneDor.SelneRix.Win.Melvavel.uPanelGridMelvavelPohreby
     Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
     Private WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
 

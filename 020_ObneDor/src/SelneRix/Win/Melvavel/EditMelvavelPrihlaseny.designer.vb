@@ -13,7 +13,7 @@ Partial Class EditMelvavelPrihlaseny
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BLayoutControl2 = New ObneDor.Fw.Win.bLayoutControl()
         Me.UPanelInfoArchiv1 = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoArchiv()
-        Me.UPanelGridFileSelneRix1 = New ObneDor.SelneRix.Win.Melvavel.uPanelGridFileSelneRix()
+        Me.UPanelGridFileSelneRix1 = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
         Me.BLookUpEditXpcPovodnaCirkZbor = New ObneDor.Fw.Win.bLookUpEditXpc()
         Me.BEnumGridLookUpEditStav = New ObneDor.Fw.Win.bImageComboBoxEdit()
         Me.BDateEditDatumPrihlasenia = New ObneDor.Fw.Win.bDateEdit()

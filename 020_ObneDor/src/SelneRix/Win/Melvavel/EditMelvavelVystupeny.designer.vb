@@ -25,7 +25,7 @@ Partial Class EditMelvavelVystupeny
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BLayoutControl2 = New ObneDor.Fw.Win.bLayoutControl()
         Me.UPanelInfoArchiv1 = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoArchiv()
-        Me.UPanelGridFileSelneRix1 = New ObneDor.SelneRix.Win.Melvavel.uPanelGridFileSelneRix()
+        Me.UPanelGridFileSelneRix1 = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
         Me.BLookUpEditXpcCirkZbor = New ObneDor.Fw.Win.bLookUpEditXpc()
         Me.BDateEditDatumVystupenia = New ObneDor.Fw.Win.bDateEdit()
         Me.BTextEditCeleMelvavelMeno = New ObneDor.Fw.Win.bTextEdit()
@@ -1057,7 +1057,7 @@ Partial Class EditMelvavelVystupeny
     Private WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
     Friend WithEvents BLayoutControl2 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents UPanelInfoArchiv1 As ObneDor.EcoSun.Win.Melvavel.uPanelInfoArchiv
-    Friend WithEvents UPanelGridFileSelneRix1 As ObneDor.SelneRix.Win.Melvavel.uPanelGridFileSelneRix
+    Friend WithEvents UPanelGridFileSelneRix1 As ObneDor.SelneRix.Win.uPanelGridFileSelneRix
     Friend WithEvents BLookUpEditXpcCirkZbor As ObneDor.Fw.Win.bLookUpEditXpc
     Friend WithEvents BDateEditDatumVystupenia As ObneDor.Fw.Win.bDateEdit
     Friend WithEvents BTextEditCeleMelvavelMeno As ObneDor.Fw.Win.bTextEdit

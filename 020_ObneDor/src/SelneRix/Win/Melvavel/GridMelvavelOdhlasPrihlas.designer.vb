@@ -23,8 +23,8 @@ Partial Class GridMelvavelOdhlasPrihlas
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridMelvavelOdhlasPrihlas))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridVystupy = New ObneDor.SelneRix.Win.Melvavel.uPanelGridMelvavelOdhlaseny()
-        Me.uPanelGridKazualiaVstupy = New ObneDor.SelneRix.Win.Melvavel.uPanelGridMelvavelPrihlaseny()
+        Me.UPanelGridVystupy = New ObneDor.EcoSun.Win.Melvavel.uPanelGridMelvavelOdhlaseny()
+        Me.uPanelGridKazualiaVstupy = New ObneDor.EcoSun.Win.Melvavel.uPanelGridMelvavelPrihlaseny()
         Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()
         Me.LayoutControlGroup3 = New DevExpress.XtraLayout.LayoutControlGroup()
@@ -182,9 +182,9 @@ Partial Class GridMelvavelOdhlasPrihlas
     End Sub
     Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents BLayoutControl1 As Global.ObneDor.Fw.Win.bLayoutControl
-    Friend WithEvents uPanelGridKazualiaVstupy As ObneDor.SelneRix.Win.Melvavel.uPanelGridMelvavelPrihlaseny
+    Friend WithEvents uPanelGridKazualiaVstupy As ObneDor.EcoSun.Win.Melvavel.uPanelGridMelvavelPrihlaseny
     Private WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-    Friend WithEvents UPanelGridVystupy As ObneDor.SelneRix.Win.Melvavel.uPanelGridMelvavelOdhlaseny
+    Friend WithEvents UPanelGridVystupy As ObneDor.EcoSun.Win.Melvavel.uPanelGridMelvavelOdhlaseny
     Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
     Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
