@@ -40,7 +40,7 @@ Public Class EditCirkZboru
     End Sub
     Private Sub LoadInitControls()
         ' A new record starts as Filialka before focus moves to the name.
-        BLookUpEditTyp.EditValue = Data.Melvavel.EnumTypFililaky.Filialka
+        BLookUpEditTyp.EditValue = Data.Melvavel.EnumTypFililaky.DceroCirkev
         BTextEditNazov.Select()
     End Sub
 

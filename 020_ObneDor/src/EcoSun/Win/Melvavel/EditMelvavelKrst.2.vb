@@ -113,7 +113,7 @@ Partial Public Class EditMelvavelKrst
         ' The positional ? parameters are filled in order, and only persons whose TypOsoby is Knaz
         ' are listed. The source uses EditUnitOfWork, so the selected priest belongs to the same
         ' unit of work as the record.
-        Dim luKnaz As New XPServerCollectionSourceSun(Me.EditUnitOfWork, GetType(tMelvavelOsoba), CriteriaOperator.Parse("Oid <> ? and TypOsoby = ?", EditObjectMelvavelKrst.Oid, tMelvavelOsoba.EnumKnaz.Knaz))
+        Dim luKnaz As New XPServerCollectionSourceSun(Me.EditUnitOfWork, GetType(tMelvavelOsoba), CriteriaOperator.Parse("Oid <> ? and TypOsoby = ?", EditObjectMelvavelKrst.Oid, tMelvavelOsoba.EnumKnaz.Kňaz))
         Me.BindSearchLookUpEdit(BSearchLookUpEditKnaz, tMelvavelOsoba.Fields.CeleMeno.PropertyName, luKnaz, tMelvavelKrst.Fields.Knaz.PropertyName & "!",
                                 New String() {tMelvavelOsoba.Fields.Priezvisko.PropertyName, tMelvavelOsoba.Fields.Meno.PropertyName, tMelvavelOsoba.Fields.DatumNarodenia.PropertyName, tMelvavelOsoba.Fields.PostovaAdresa.Dot(tAdresa.Fields.CelaAdresa).PropertyName})
 

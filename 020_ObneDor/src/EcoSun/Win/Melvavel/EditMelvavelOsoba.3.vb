@@ -36,7 +36,7 @@ Partial Public Class EditMelvavelOsoba
         BindXpoDateEdit(BDateEditDatumZavedenia, "DatumZavedenia")
         BindXpoDateEdit(BDateEditDatumKrstu, "DatumKrstu")
         ' One query of priests serves both the baptism and the confirmation priest lookups.
-        Dim lKnaziXpCol As New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(Data.Melvavel.tMelvavelOsoba), CriteriaOperator.Parse("TypOsoby = ?", Data.Melvavel.tMelvavelOsoba.EnumKnaz.Knaz))
+        Dim lKnaziXpCol As New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(Data.Melvavel.tMelvavelOsoba), CriteriaOperator.Parse("TypOsoby = ?", Data.Melvavel.tMelvavelOsoba.EnumKnaz.Kňaz))
         BindSearchLookUpEdit(BSearchLookUpEditKnazPriKrste, "CeleMeno", lKnaziXpCol, "KnazKrstu!", {"Priezvisko", "Meno", "DatumNarodenia", "PostovaAdresa.CelaAdresa"})
         BindSearchLookUpEdit(BSearchLookUpEditXno1, "CeleMeno", lKnaziXpCol, "KnazKonfirmacie!", {"Priezvisko", "Meno", "DatumNarodenia", "PostovaAdresa.CelaAdresa"})
         BindXpoDateEdit(BDateEditDatumKonfirm, "DatumKonfirmacie")
@@ -100,8 +100,8 @@ Partial Public Class EditMelvavelOsoba
         BindSearchLookUpEdit(BSearchLookUpZamestnanie, Data.tSKISCO08.Fields.Popis.PropertyName, New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(Data.tSKISCO08)), "Zamestnanie!", {Data.tSKISCO08.Fields.Kod.PropertyName, Data.tSKISCO08.Fields.Popis.PropertyName})
         ' matka/otec
 
-        Dim lOtciXnCol As New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(Data.Melvavel.tMelvavelOsoba), CriteriaOperator.Parse("Oid <> ? and Pohlavie = ?", (EditObjectMelvavelOsoba).Oid, Data.enumPohlavie.Muz))
-        Dim lMatkyXnCol As New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(Data.Melvavel.tMelvavelOsoba), CriteriaOperator.Parse("Oid <> ? and Pohlavie = ?", (EditObjectMelvavelOsoba).Oid, Data.enumPohlavie.Zena))
+        Dim lOtciXnCol As New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(Data.Melvavel.tMelvavelOsoba), CriteriaOperator.Parse("Oid <> ? and Pohlavie = ?", (EditObjectMelvavelOsoba).Oid, Data.enumPohlavie.Muž))
+        Dim lMatkyXnCol As New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(Data.Melvavel.tMelvavelOsoba), CriteriaOperator.Parse("Oid <> ? and Pohlavie = ?", (EditObjectMelvavelOsoba).Oid, Data.enumPohlavie.Žena))
         ' This must run before the spouse lookup is bound below, since that binding uses
         ' lServerCollectionManzel.
         SetLServerCollectionManzel()
@@ -117,7 +117,7 @@ Partial Public Class EditMelvavelOsoba
     Private Sub SetLServerCollectionManzel()
         ' Spouse candidates are people of the opposite sex, never the person itself. Any Pohlavie
         ' other than Zena, including an unset value, offers women.
-        lServerCollectionManzel = New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(Data.Melvavel.tMelvavelOsoba), CriteriaOperator.Parse("Oid <> ? and Pohlavie = ?", (EditObjectMelvavelOsoba).Oid, IIf(EditObjectMelvavelOsoba.Pohlavie = Data.enumPohlavie.Zena, Data.enumPohlavie.Muz, Data.enumPohlavie.Zena)))
+        lServerCollectionManzel = New Fw.Data.XPServerCollectionSourceSun(EditUnitOfWork, GetType(Data.Melvavel.tMelvavelOsoba), CriteriaOperator.Parse("Oid <> ? and Pohlavie = ?", (EditObjectMelvavelOsoba).Oid, IIf(EditObjectMelvavelOsoba.Pohlavie = Data.enumPohlavie.Žena, Data.enumPohlavie.Muž, Data.enumPohlavie.Žena)))
     End Sub
 
 

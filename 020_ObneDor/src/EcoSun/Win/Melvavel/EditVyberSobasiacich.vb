@@ -51,21 +51,21 @@ Public Class EditVyberSobasiacich
 		If EditObjectMelvavelSobase.Osoba Is Nothing Then
 			EditObjectMelvavelSobase.Osoba = EditUnitOfWork.FindObject(GetType(tMelvavelOsoba), CriteriaOperator.Parse("Oid = ?", ParentObject.Oid))
 
-			If EditObjectMelvavelSobase.Osoba.Pohlavie = enumPohlavie.Muz Then
+			If EditObjectMelvavelSobase.Osoba.Pohlavie = enumPohlavie.Muž Then
 				EditObjectMelvavelSobase.Zenich = EditObjectMelvavelSobase.Osoba
-			ElseIf EditObjectMelvavelSobase.Osoba.Pohlavie = enumPohlavie.Zena Then
+			ElseIf EditObjectMelvavelSobase.Osoba.Pohlavie = enumPohlavie.Žena Then
 				EditObjectMelvavelSobase.Nevesta = EditObjectMelvavelSobase.Osoba
 			End If
 		End If
 
 		Dim xpServerCollectionSourceZenich As XPServerCollectionSourceSun
 		xpServerCollectionSourceZenich = New XPServerCollectionSourceSun(EditUnitOfWork,
-			GetType(tMelvavelOsoba), CriteriaOperator.Parse("Pohlavie = ?", enumPohlavie.Muz))
+			GetType(tMelvavelOsoba), CriteriaOperator.Parse("Pohlavie = ?", enumPohlavie.Muž))
 		BindSearchLookUpEdit(BSearchLookUpEditXnoZenich, "CeleMeno", xpServerCollectionSourceZenich, "Zenich!", New String() {"Priezvisko", "Meno", "DatumNarodenia", "PostovaAdresa.CelaAdresa"})
 
 		Dim xpServerCollectionSourceNevesta As XPServerCollectionSourceSun
 		xpServerCollectionSourceNevesta = New XPServerCollectionSourceSun(EditUnitOfWork,
-			GetType(tMelvavelOsoba), CriteriaOperator.Parse("Pohlavie = ?", enumPohlavie.Zena))
+			GetType(tMelvavelOsoba), CriteriaOperator.Parse("Pohlavie = ?", enumPohlavie.Žena))
 		BindSearchLookUpEdit(BSearchLookUpEditXnoNevesta, "CeleMeno", xpServerCollectionSourceNevesta, "Nevesta!", New String() {"Priezvisko", "Meno", "DatumNarodenia", "PostovaAdresa.CelaAdresa"})
 
 
@@ -179,7 +179,7 @@ Public Class EditVyberSobasiacich
 
 		UcStyriEditTlacitka1.DveTlacidla = True
 		' The parent person already fills the bride side, so that lookup is locked.
-		If EditObjectMelvavelSobase.Osoba.Pohlavie = enumPohlavie.Zena Then
+		If EditObjectMelvavelSobase.Osoba.Pohlavie = enumPohlavie.Žena Then
 			BSearchLookUpEditXnoNevesta.Enabled = False
 		Else
 			BSearchLookUpEditXnoZenich.Enabled = True

@@ -316,12 +316,12 @@ Partial Class ImportEcmzXls
                         Microsoft.VisualBasic.Right(xKnaz, 2).Trim.ToUpper.Equals("LÁ") Or _
                         Microsoft.VisualBasic.Right(xKnaz, 2).Trim.ToUpper.Equals("NÁ") Or _
                         Microsoft.VisualBasic.Right(xKnaz, 2).Trim.ToUpper.Equals("HÁ") Then
-                            eKnaz.Pohlavie = Data.enumPohlavie.żena
+                            eKnaz.Pohlavie = Data.enumPohlavie.Žena
                         Else
                             eKnaz.Pohlavie = Data.enumPohlavie.muž
                         End If
                         ' Type and parish are set only on a newly created priest.
-                        eKnaz.TypOsoby = Data.Melvavel.tMelvavelOsoba.EnumKnaz.knaz
+                        eKnaz.TypOsoby = Data.Melvavel.tMelvavelOsoba.EnumKnaz.Kňaz
                         eKnaz.CirkZbor = eCbor
                     End If
                 End If
@@ -554,7 +554,7 @@ Partial Class ImportEcmzXls
                             eMatkaZenicha.Priezvisko = xZ_Rodic2priezvisko
                         End If
 
-                        eMatkaZenicha.Pohlavie = Data.enumPohlavie.żena
+                        eMatkaZenicha.Pohlavie = Data.enumPohlavie.Žena
                         aAdresaMatkyZenicha.Mesto = xZ_Rodic2miestoTB
                         eMatkaZenicha.Adresy.Add(aAdresaMatkyZenicha)
                         eMatkaZenicha.DomacaAdresa = aAdresaMatkyZenicha
@@ -631,7 +631,7 @@ Partial Class ImportEcmzXls
                         eNevesta = New tMelvavelOsoba(nUoW)
                         aAdresaNevesty = New tAdresa(nUoW)
                         eNevesta.Oid = Guid.NewGuid
-                        eNevesta.Pohlavie = Data.enumPohlavie.żena
+                        eNevesta.Pohlavie = Data.enumPohlavie.Žena
 
                         If xN_Meno.Length > 20 Then
                             eNevesta.Meno = xN_Meno.Substring(0, 20)
@@ -807,7 +807,7 @@ Partial Class ImportEcmzXls
                         Else
                             eMatkaNevesty.Priezvisko = xN_Rodic2priezvisko
                         End If
-                        eMatkaNevesty.Pohlavie = Data.enumPohlavie.żena
+                        eMatkaNevesty.Pohlavie = Data.enumPohlavie.Žena
                         ' As for the bride's father, this address is not added to Adresy.
                         aAdresaMatkyNevesty.Mesto = xN_Rodic2miestoTB
                         eMatkaNevesty.DomacaAdresa = aAdresaMatkyNevesty
@@ -905,7 +905,7 @@ Partial Class ImportEcmzXls
                             Microsoft.VisualBasic.Right(xSv1Priezvisko, 2).Trim.ToUpper.Equals("LÁ") Or _
                             Microsoft.VisualBasic.Right(xSv1Priezvisko, 2).Trim.ToUpper.Equals("NÁ") Or _
                             Microsoft.VisualBasic.Right(xSv1Priezvisko, 2).Trim.ToUpper.Equals("HÁ") Then
-                                eSvedok1.Pohlavie = Data.enumPohlavie.żena
+                                eSvedok1.Pohlavie = Data.enumPohlavie.Žena
                             Else
                                 eSvedok1.Pohlavie = Data.enumPohlavie.muž
                             End If
@@ -984,7 +984,7 @@ Partial Class ImportEcmzXls
                             Microsoft.VisualBasic.Right(xSv2Priezvisko, 2).Trim.ToUpper.Equals("LÁ") Or _
                             Microsoft.VisualBasic.Right(xSv2Priezvisko, 2).Trim.ToUpper.Equals("NÁ") Or _
                             Microsoft.VisualBasic.Right(xSv2Priezvisko, 2).Trim.ToUpper.Equals("HÁ") Then
-                                eSvedok2.Pohlavie = Data.enumPohlavie.żena
+                                eSvedok2.Pohlavie = Data.enumPohlavie.Žena
                             Else
                                 eSvedok2.Pohlavie = Data.enumPohlavie.muž
                             End If

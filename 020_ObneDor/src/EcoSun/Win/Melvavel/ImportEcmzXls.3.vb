@@ -265,9 +265,9 @@ Namespace EcoSun.Win.Melvavel
                             If Right(krKnaz, 3).Trim.ToUpper.Equals("OVÁ") Or Right(krKnaz, 2).Trim.ToUpper.Equals("KÁ") _
                                 Or Right(krKnaz, 2).Trim.ToUpper.Equals("LÁ") Or Right(krKnaz, 2).Trim.ToUpper.Equals("NÁ") _
                                 Or Right(krKnaz, 2).Trim.ToUpper.Equals("HÁ") Then
-                                knaz.Pohlavie = enumPohlavie.Zena
+                                knaz.Pohlavie = enumPohlavie.Žena
                             Else
-                                knaz.Pohlavie = enumPohlavie.Muz
+                                knaz.Pohlavie = enumPohlavie.Muž
                             End If
 
                             knaz.TypOsoby = tMelvavelOsoba.EnumKnaz.kňažnému
@@ -341,9 +341,9 @@ Namespace EcoSun.Win.Melvavel
                             ' Only the exact text "muž" gives a man. Any other value, including an
                             ' empty cell, gives a woman.
                             If pohlavieKonf = "muž" Then
-                                nvKonfirmovana.Pohlavie = enumPohlavie.Muz
+                                nvKonfirmovana.Pohlavie = enumPohlavie.Muž
                             Else
-                                nvKonfirmovana.Pohlavie = enumPohlavie.Zena
+                                nvKonfirmovana.Pohlavie = enumPohlavie.Žena
                             End If
 
                             adresa.Mesto = tbMesto
@@ -410,7 +410,7 @@ Namespace EcoSun.Win.Melvavel
 
                             ' The first set of parent columns is always treated as the father, and
                             ' the second set as the mother.
-                            nvOtec.Pohlavie = enumPohlavie.Muz
+                            nvOtec.Pohlavie = enumPohlavie.Muž
 
                             nvOtec.StavOsoby = EnumStavOsoby.cirkevný_človek
 
@@ -534,7 +534,7 @@ Namespace EcoSun.Win.Melvavel
                                 nvMatka.Priezvisko = rodic2Priezvisko
                             End If
 
-                            nvMatka.Pohlavie = enumPohlavie.Zena
+                            nvMatka.Pohlavie = enumPohlavie.Žena
 
                             nvMatka.StavOsoby = EnumStavOsoby.cirkevný_človek
 

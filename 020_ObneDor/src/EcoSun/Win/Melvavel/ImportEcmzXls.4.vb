@@ -177,9 +177,9 @@ Partial Class ImportEcmzXls
                 ' Only the exact text "manželský" counts as marital birth. An empty cell or any
                 ' other spelling is stored as non-marital.
                 If cell_zvazok = "manželský" Then
-                    melvavelKrst.NarodenyAko = EnumNarodeny.Manzelske
+                    melvavelKrst.NarodenyAko = EnumNarodeny.Manželský
                 Else
-                    melvavelKrst.NarodenyAko = EnumNarodeny.Nemanzelske
+                    melvavelKrst.NarodenyAko = EnumNarodeny.Nemanželský
                 End If
                 ' The RichTextBox converts the plain note text to RTF. Poznamka holds the RTF form
                 ' and Poznamka2 the plain text. The same control is reused for every row.
@@ -250,9 +250,9 @@ Partial Class ImportEcmzXls
                         ' the whole cell.
                         If Right(cell_krknaz, 3).Trim.ToUpper.Equals("OVÁ") Or Right(cell_krknaz, 2).Trim.ToUpper.Equals("KÁ") Or Right(cell_krknaz, 2).Trim.ToUpper.Equals("LÁ") Or
                         Right(cell_krknaz, 2).Trim.ToUpper.Equals("NÁ") Or Right(cell_krknaz, 2).Trim.ToUpper.Equals("HÁ") Then
-                            krstnyOtec.Pohlavie = enumPohlavie.zena
+                            krstnyOtec.Pohlavie = enumPohlavie.Žena
                         Else
-                            krstnyOtec.Pohlavie = enumPohlavie.muz
+                            krstnyOtec.Pohlavie = enumPohlavie.Muž
                         End If
                         krstnyOtec.TypOsoby = tMelvavelOsoba.EnumKnaz.Faraz
                         ' A new priest is attached to this row's congregation and gets the priest
@@ -310,9 +310,9 @@ Partial Class ImportEcmzXls
                         ' Only the exact text "muž" gives male, and anything else, including an
                         ' empty cell, gives female.
                         If cell_pohlavie = "muž" Then
-                            narodeny.Pohlavie = enumPohlavie.muz
+                            narodeny.Pohlavie = enumPohlavie.Muž
                         Else
-                            narodeny.Pohlavie = enumPohlavie.zena
+                            narodeny.Pohlavie = enumPohlavie.Žena
                         End If
                         adresaNar.Mesto = cell_tbmesto
                         adresaNar.PSC = cell_tbpsc
@@ -366,10 +366,10 @@ Partial Class ImportEcmzXls
                             otec.Priezvisko = cell_rodic1priezvisko
                         End If
 
-                        otec.Pohlavie = enumPohlavie.muz
+                        otec.Pohlavie = enumPohlavie.Muž
 
                         'ak je narodenie manzelske skontroluj ci bydlisko je rovnake
-                        If melvavelKrst.NarodenyAko = EnumNarodeny.Manzelske Then
+                        If melvavelKrst.NarodenyAko = EnumNarodeny.Manželský Then
                             If System.Text.RegularExpressions.Regex.Replace(cell_tbmesto, " ", "", System.Text.RegularExpressions.RegexOptions.IgnoreCase) = System.Text.RegularExpressions.Regex.Replace(cell_rodic1miestoTB, " ", "", System.Text.RegularExpressions.RegexOptions.IgnoreCase) Then
                                 adresaOtec.Ulica = cell_tbulica
                                 adresaOtec.PSC = cell_tbpsc
@@ -467,10 +467,10 @@ Partial Class ImportEcmzXls
                             matka.Priezvisko = cell_rodic2priezvisko
                         End If
 
-                        matka.Pohlavie = enumPohlavie.zena
+                        matka.Pohlavie = enumPohlavie.Žena
 
                         'ak je narodenie manzelske skontroluj ci bydlisko je rovnake
-                        If melvavelKrst.NarodenyAko = EnumNarodeny.Manzelske Then
+                        If melvavelKrst.NarodenyAko = EnumNarodeny.Manželský Then
                             If System.Text.RegularExpressions.Regex.Replace(cell_tbmesto, " ", "", System.Text.RegularExpressions.RegexOptions.IgnoreCase) = System.Text.RegularExpressions.Regex.Replace(cell_rodic2miestoTB, " ", "", System.Text.RegularExpressions.RegexOptions.IgnoreCase) Then
                                 adresaMatka.Ulica = cell_tbulica
                                 adresaMatka.PSC = cell_tbpsc
@@ -557,14 +557,14 @@ Partial Class ImportEcmzXls
                         ' The first godparent starts as male and the second as female. When a
                         ' surname is present, its ending overrides this: OVÁ, KÁ, LÁ, NÁ or HÁ
                         ' gives female and any other ending gives male.
-                        krrodic1.Pohlavie = enumPohlavie.muz
+                        krrodic1.Pohlavie = enumPohlavie.Muž
                         krrodic1.StavOsoby = EnumStavOsoby.Externy
                         If Not String.IsNullOrEmpty(cell_krrodic1priezvisko) Then
                             If Right(cell_krrodic1priezvisko, 3).Trim.ToUpper.Equals("OVÁ") Or Right(cell_krrodic1priezvisko, 2).Trim.ToUpper.Equals("KÁ") Or Right(cell_krrodic1priezvisko, 2).Trim.ToUpper.Equals("LÁ") Or
                         Right(cell_krrodic1priezvisko, 2).Trim.ToUpper.Equals("NÁ") Or Right(cell_krrodic1priezvisko, 2).Trim.ToUpper.Equals("HÁ") Then
-                                krrodic1.Pohlavie = enumPohlavie.zena
+                                krrodic1.Pohlavie = enumPohlavie.Žena
                             Else
-                                krrodic1.Pohlavie = enumPohlavie.muz
+                                krrodic1.Pohlavie = enumPohlavie.Muž
                             End If
                         End If
 
@@ -641,14 +641,14 @@ Partial Class ImportEcmzXls
                             krrodic2.Priezvisko = cell_krrodic2priezvisko
                         End If
 
-                        krrodic2.Pohlavie = enumPohlavie.zena
+                        krrodic2.Pohlavie = enumPohlavie.Žena
                         krrodic2.StavOsoby = EnumStavOsoby.Externy
                         If Not String.IsNullOrEmpty(cell_krrodic2priezvisko) Then
                             If Right(cell_krrodic2priezvisko, 3).Trim.ToUpper.Equals("OVÁ") Or Right(cell_krrodic2priezvisko, 2).Trim.ToUpper.Equals("KÁ") Or Right(cell_krrodic2priezvisko, 2).Trim.ToUpper.Equals("LÁ") Or
                         Right(cell_krrodic2priezvisko, 2).Trim.ToUpper.Equals("NÁ") Or Right(cell_krrodic2priezvisko, 2).Trim.ToUpper.Equals("HÁ") Then
-                                krrodic2.Pohlavie = enumPohlavie.zena
+                                krrodic2.Pohlavie = enumPohlavie.Žena
                             Else
-                                krrodic2.Pohlavie = enumPohlavie.muz
+                                krrodic2.Pohlavie = enumPohlavie.Muž
                             End If
                         End If
                         adresa.Mesto = cell_krrodic2miestoTB

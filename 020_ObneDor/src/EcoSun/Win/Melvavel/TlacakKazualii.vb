@@ -139,7 +139,7 @@ Public Class TlacakKazualii
 
         If oTlacakTree.Index = 100 Or oTlacakTree.Index = 110 Or oTlacakTree.Index = 105 Then
             ' Lists only wedding rows whose Osoba is male.
-            Dim lsobas As XPServerCollectionSourceSun = New XPServerCollectionSourceSun(Uow, GetType(tMelvavelSobase), CriteriaOperator.Parse("Osoba.Pohlavie = ?", enumPohlavie.Muz))
+            Dim lsobas As XPServerCollectionSourceSun = New XPServerCollectionSourceSun(Uow, GetType(tMelvavelSobase), CriteriaOperator.Parse("Osoba.Pohlavie = ?", enumPohlavie.Muž))
             SpolFun.BindXpoGridLookup(BGridLookUpEditRegistracnyList, _
                                       "Sobasiaci", _
                                       lsobas, _

@@ -185,13 +185,13 @@ Public Class ecmvypocty
                 itemZamestnanec.CirkZbor = rowPohreb.CirkZbor
             End If
             ' A payment type outside these four still adds to the overall totals below.
-            If rowPohreb.TypPlatby = EnumTypPlatby.cirkevnyPoplatok Then
+            If rowPohreb.TypPlatby = EnumTypPlatby.Cirkevný_poplatok Then
                 itemZamestnanec.SumCirkevnyPoplatokZaplate += rowPohreb.SumaZaplatene
                 itemZamestnanec.SumCirkevnyPoplatok += rowPohreb.SumaNavrh
             ElseIf rowPohreb.TypPlatby = EnumTypPlatby.zbierka Then
                 itemZamestnanec.SumZbierkaZaplate += rowPohreb.SumaZaplatene
                 itemZamestnanec.SumZbierka += rowPohreb.SumaNavrh
-            ElseIf rowPohreb.TypPlatby = EnumTypPlatby.ine Then
+            ElseIf rowPohreb.TypPlatby = EnumTypPlatby.Iné Then
                 itemZamestnanec.SumIneZaplate += rowPohreb.SumaZaplatene
                 itemZamestnanec.SumIne += rowPohreb.SumaNavrh
             ElseIf rowPohreb.TypPlatby = EnumTypPlatby.milodar Then
@@ -223,7 +223,7 @@ Public Class ecmvypocty
             End If
             ' Links the person summary to the congregation summary it belongs to.
             itemZamestnanecMzdaOsobnyUcet.Sumare = itemZamestnanec
-            If rowPohreb.TypPlatby = EnumTypPlatby.cirkevnyPoplatok Then
+            If rowPohreb.TypPlatby = EnumTypPlatby.Cirkevný_poplatok Then
                 ' Each person, congregation and type combination is a single group, so the
                 ' per-type sums are assigned. The overall totals below are added across that
                 ' person's types.
@@ -232,7 +232,7 @@ Public Class ecmvypocty
             ElseIf rowPohreb.TypPlatby = EnumTypPlatby.zbierka Then
                 itemZamestnanecMzdaOsobnyUcet.SumZbierkaZaplate = rowPohreb.SumaZaplatene
                 itemZamestnanecMzdaOsobnyUcet.SumZbierka = rowPohreb.SumaNavrh
-            ElseIf rowPohreb.TypPlatby = EnumTypPlatby.ine Then
+            ElseIf rowPohreb.TypPlatby = EnumTypPlatby.Iné Then
                 itemZamestnanecMzdaOsobnyUcet.SumIneZaplate = rowPohreb.SumaZaplatene
                 itemZamestnanecMzdaOsobnyUcet.SumIne = rowPohreb.SumaNavrh
             ElseIf rowPohreb.TypPlatby = EnumTypPlatby.milodar Then

@@ -307,14 +307,14 @@ Namespace EcoSun.Win.Melvavel
                            Right(hodnotaPohrebKnaz, 2).Trim.ToUpper.Equals("LÁ") Or _
                            Right(hodnotaPohrebKnaz, 2).Trim.ToUpper.Equals("NÁ") Or _
                         Right(hodnotaPohrebKnaz, 2).Trim.ToUpper.Equals("HÁ") Then
-                            eKnaz.Pohlavie = enumPohlavie.Zena
+                            eKnaz.Pohlavie = enumPohlavie.Žena
                         Else
-                            eKnaz.Pohlavie = enumPohlavie.Muz
+                            eKnaz.Pohlavie = enumPohlavie.Muž
                         End If
 
                         ' Only a newly created priest gets the Knaz type and this row's
                         ' congregation.
-                        eKnaz.TypOsoby = tMelvavelOsoba.EnumKnaz.Knaz
+                        eKnaz.TypOsoby = tMelvavelOsoba.EnumKnaz.Kňaz
                         eKnaz.CirkZbor = cirkZbor
                     End If
                 End If
@@ -383,9 +383,9 @@ Namespace EcoSun.Win.Melvavel
                         ' Only the exact value "muž" gives a man. An empty value, different casing
                         ' or anything else gives a woman.
                         If hodnotaPohrebPohlavie = "muž" Then
-                            osZosnuly.Pohlavie = enumPohlavie.Muz
+                            osZosnuly.Pohlavie = enumPohlavie.Muž
                         Else
-                            osZosnuly.Pohlavie = enumPohlavie.Zena
+                            osZosnuly.Pohlavie = enumPohlavie.Žena
                         End If
 
                         adresazosnuly.Mesto = hodnotaPohrebMesto
@@ -404,30 +404,30 @@ Namespace EcoSun.Win.Melvavel
                         ' burial.
                         Select Case hodnotaPohrebStav
                             Case "slobodný"
-                                osZosnuly.StavOsoby = EnumStavOsoby.slobodny_slobodna
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.slobodny_slobodna
+                                osZosnuly.StavOsoby = EnumStavOsoby.Slobodný_á
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Slobodný_á
 
                             Case "slobodná"
-                                osZosnuly.StavOsoby = EnumStavOsoby.slobodny_slobodna
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.slobodny_slobodna
+                                osZosnuly.StavOsoby = EnumStavOsoby.Slobodný_á
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Slobodný_á
                             Case "ženatý"
-                                osZosnuly.StavOsoby = EnumStavOsoby.zenaty_vydata
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.zenaty_vydata
+                                osZosnuly.StavOsoby = EnumStavOsoby.Ženatý_Vydatá
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Ženatý_Vydatá
                             Case "vydatá"
-                                osZosnuly.StavOsoby = EnumStavOsoby.zenaty_vydata
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.zenaty_vydata
+                                osZosnuly.StavOsoby = EnumStavOsoby.Ženatý_Vydatá
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Ženatý_Vydatá
                             Case "rozvedený"
-                                osZosnuly.StavOsoby = EnumStavOsoby.rozvedeny_rozvedena
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.rozvedeny_rozvedena
+                                osZosnuly.StavOsoby = EnumStavOsoby.Rozvedený_á
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Rozvedený_á
                             Case "rozvedená"
-                                osZosnuly.StavOsoby = EnumStavOsoby.rozvedeny_rozvedena
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.rozvedeny_rozvedena
+                                osZosnuly.StavOsoby = EnumStavOsoby.Rozvedený_á
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Rozvedený_á
                             Case "vdovec"
-                                osZosnuly.StavOsoby = EnumStavOsoby.vdovec_vdova
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.vdovec_vdova
+                                osZosnuly.StavOsoby = EnumStavOsoby.Vdovec_á
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Vdovec_á
                             Case "vdova"
-                                osZosnuly.StavOsoby = EnumStavOsoby.vdovec_vdova
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.vdovec_vdova
+                                osZosnuly.StavOsoby = EnumStavOsoby.Vdovec_á
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Vdovec_á
                         End Select
 
                     Else
@@ -437,21 +437,21 @@ Namespace EcoSun.Win.Melvavel
                         ' gender.
                         Select Case hodnotaPohrebStav
                             Case "slobodný"
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.slobodny_slobodna
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Slobodný_á
                             Case "slobodná"
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.slobodny_slobodna
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Slobodný_á
                             Case "ženatý"
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.zenaty_vydata
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Ženatý_Vydatá
                             Case "vydatá"
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.zenaty_vydata
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Ženatý_Vydatá
                             Case "rozvedený"
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.rozvedeny_rozvedena
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Rozvedený_á
                             Case "rozvedená"
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.rozvedeny_rozvedena
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Rozvedený_á
                             Case "vdovec"
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.vdovec_vdova
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Vdovec_á
                             Case "vdova"
-                                melvavelPohreb.StavOsoby = EnumStavOsoby.vdovec_vdova
+                                melvavelPohreb.StavOsoby = EnumStavOsoby.Vdovec_á
                         End Select
 
                     End If
@@ -500,7 +500,7 @@ Namespace EcoSun.Win.Melvavel
                         End If
                         ' A newly created father is always a man. An existing one keeps his stored
                         ' gender.
-                        osDomacnost.Pohlavie = enumPohlavie.Muz
+                        osDomacnost.Pohlavie = enumPohlavie.Muž
                         otecAdresa.Mesto = hodnotaOtecMiestoTB
                         osDomacnost.Adresy.Add(otecAdresa)
                         osDomacnost.DomacaAdresa = otecAdresa
@@ -561,15 +561,15 @@ Namespace EcoSun.Win.Melvavel
                         ' unset.
                         Select Case hodnotaOtecStav
                             Case "slobodný"
-                                osDomacnost.StavOsoby = EnumStavOsoby.slobodny_slobodna
+                                osDomacnost.StavOsoby = EnumStavOsoby.Slobodný_á
                             Case "ženatý"
-                                osDomacnost.StavOsoby = EnumStavOsoby.zenaty_vydata
+                                osDomacnost.StavOsoby = EnumStavOsoby.Ženatý_Vydatá
                             Case "rozvedený"
-                                osDomacnost.StavOsoby = EnumStavOsoby.rozvedeny_rozvedena
+                                osDomacnost.StavOsoby = EnumStavOsoby.Rozvedený_á
                             Case "vdovec"
-                                osDomacnost.StavOsoby = EnumStavOsoby.vdovec_vdova
+                                osDomacnost.StavOsoby = EnumStavOsoby.Vdovec_á
                             Case "+"
-                                osDomacnost.StavOsoby = EnumStavOsoby.zosnuly
+                                osDomacnost.StavOsoby = EnumStavOsoby.Zosnulý_á
                                 osDomacnost.Zosnuly = True
 
                         End Select
@@ -610,7 +610,7 @@ Namespace EcoSun.Win.Melvavel
                         Else
                             osSuperDomacnost.Priezvisko = hodnotaMatkaPriezvisko
                         End If
-                        osSuperDomacnost.Pohlavie = enumPohlavie.Zena
+                        osSuperDomacnost.Pohlavie = enumPohlavie.Žena
                         matkaAdresa.Mesto = hodnotaMatkaMiestoTB
                         osSuperDomacnost.Adresy.Add(matkaAdresa)
                         osSuperDomacnost.DomacaAdresa = matkaAdresa
@@ -665,15 +665,15 @@ Namespace EcoSun.Win.Melvavel
                         ' her dead.
                         Select Case hodnotaMatkaStav
                             Case "slobodná"
-                                osSuperDomacnost.StavOsoby = EnumStavOsoby.slobodny_slobodna
+                                osSuperDomacnost.StavOsoby = EnumStavOsoby.Slobodný_á
                             Case "vydatá"
-                                osSuperDomacnost.StavOsoby = EnumStavOsoby.zenaty_vydata
+                                osSuperDomacnost.StavOsoby = EnumStavOsoby.Ženatý_Vydatá
                             Case "rozvedená"
-                                osSuperDomacnost.StavOsoby = EnumStavOsoby.rozvedeny_rozvedena
+                                osSuperDomacnost.StavOsoby = EnumStavOsoby.Rozvedený_á
                             Case "vdova"
-                                osSuperDomacnost.StavOsoby = EnumStavOsoby.vdovec_vdova
+                                osSuperDomacnost.StavOsoby = EnumStavOsoby.Vdovec_á
                             Case "+"
-                                osSuperDomacnost.StavOsoby = EnumStavOsoby.zosnuly
+                                osSuperDomacnost.StavOsoby = EnumStavOsoby.Zosnulý_á
                                 osSuperDomacnost.Zosnuly = True
 
                         End Select
@@ -767,30 +767,30 @@ Namespace EcoSun.Win.Melvavel
                         ' The spouse gets the opposite gender of the deceased. Any deceased value
                         ' other than exactly "muž" makes the spouse a man.
                         If hodnotaPohrebPohlavie = "muž" Then
-                            osManzel.Pohlavie = enumPohlavie.Zena
+                            osManzel.Pohlavie = enumPohlavie.Žena
                         Else
-                            osManzel.Pohlavie = enumPohlavie.Muz
+                            osManzel.Pohlavie = enumPohlavie.Muž
                         End If
 
                         Select Case hodnotaManzelStav
                             Case "slobodný"
-                                osManzel.StavOsoby = EnumStavOsoby.slobodny_slobodna
+                                osManzel.StavOsoby = EnumStavOsoby.Slobodný_á
                             Case "slobodná"
-                                osManzel.StavOsoby = EnumStavOsoby.slobodny_slobodna
+                                osManzel.StavOsoby = EnumStavOsoby.Slobodný_á
                             Case "ženatý"
-                                osManzel.StavOsoby = EnumStavOsoby.zenaty_vydata
+                                osManzel.StavOsoby = EnumStavOsoby.Ženatý_Vydatá
                             Case "vydatá"
-                                osManzel.StavOsoby = EnumStavOsoby.zenaty_vydata
+                                osManzel.StavOsoby = EnumStavOsoby.Ženatý_Vydatá
                             Case "rozvedený"
-                                osManzel.StavOsoby = EnumStavOsoby.rozvedeny_rozvedena
+                                osManzel.StavOsoby = EnumStavOsoby.Rozvedený_á
                             Case "rozvedená"
-                                osManzel.StavOsoby = EnumStavOsoby.rozvedeny_rozvedena
+                                osManzel.StavOsoby = EnumStavOsoby.Rozvedený_á
                             Case "vdovec"
-                                osManzel.StavOsoby = EnumStavOsoby.vdovec_vdova
+                                osManzel.StavOsoby = EnumStavOsoby.Vdovec_á
                             Case "vdova"
-                                osManzel.StavOsoby = EnumStavOsoby.vdovec_vdova
+                                osManzel.StavOsoby = EnumStavOsoby.Vdovec_á
                             Case "+"
-                                osManzel.StavOsoby = EnumStavOsoby.zosnuly
+                                osManzel.StavOsoby = EnumStavOsoby.Zosnulý_á
                                 osManzel.Zosnuly = True
 
                         End Select
