@@ -21,6 +21,9 @@ Public Class EditDetailParametre
     Public TypLayout As String
     ''' <summary>A second helper object handed to the edit form (the object the window was opened for).</summary>
     Public PomocnyPObject As Object
+    ''' <summary>Set by a caller that opens the edit form from another edit form (its parent); the form then leaves out
+    ''' what would open that parent again (m020: the Melvavel plan and info panels).</summary>
+    Public VolalRodic As Boolean
     ''' <summary>The data source the edit form's lists are filled from: the one the caller gives, else the list of the
     ''' grid panel the form was opened from (e.g. the record's rights EditOpravnenia checks its new row against).</summary>
     Public Property DataSource As Object

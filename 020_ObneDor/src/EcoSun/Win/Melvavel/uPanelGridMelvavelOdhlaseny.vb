@@ -16,7 +16,7 @@ Public Class uPanelGridMelvavelOdhlaseny
         ' Edits, and lists shown under a parent panel, keep the standard editor.
         If EditMod = EditMod.eNewMod And ParentPanel Is Nothing Then
             oEditFormNova = New NovaKazualia(CType(oAplikaciaWin, EcoSun.Win.AplikaciaWinEcoSun), Me)
-            oEditFormNova.SpustNovy(Data.Melvavel.EnumTypKazualie.eOdhlaseny)
+            oEditFormNova.SpustNovy(EnumTypKazualie.Odhlásenie)
             ' Skips the standard editor; the deregistration dialog takes its place.
             nespusti = True
         End If

@@ -15,7 +15,7 @@ Public Class uPanelGridMelvavelPrihlaseny
         ' Edits, and lists shown under a parent panel, keep the standard editor.
         If EditMod = EditMod.eNewMod And ParentPanel Is Nothing Then
             oEditFormNova = New NovaKazualia(CType(oAplikaciaWin, EcoSun.Win.AplikaciaWinEcoSun), Me)
-            oEditFormNova.SpustNovy(Data.Melvavel.EnumTypKazualie.ePrihlaseny)
+            oEditFormNova.SpustNovy(EnumTypKazualie.Prihlásenie)
             ' Skips the standard editor; the registration dialog takes its place.
             nespusti = True
         End If

@@ -23,7 +23,7 @@ Public Class uPanelGridMelvavelSobase
                 ' instead of the grid's own form, and nespusti = True stops the base form from
                 ' also opening.
                 Dim nKaz As New NovaKazualia(oAplikaciaWin, Me)
-                nKaz.SpustNovy(EnumTypKazualie.SOBASE_OSOBA)
+                nKaz.SpustNovy(EnumTypKazualie.Sobáš)
 
 
                 nespusti = True

@@ -17,7 +17,7 @@ Public Class uPanelGridMelvavelVstupeny
         ' Edits, and lists shown under a parent panel, keep the standard editor.
         If EditMod = EditMod.eNewMod And ParentPanel Is Nothing Then
             oEditFormNova = New NovaKazualia(CType(oAplikaciaWin, EcoSun.Win.AplikaciaWinEcoSun), Me)
-            oEditFormNova.SpustNovy(Data.Melvavel.EnumTypKazualie.eVstupeny)
+            oEditFormNova.SpustNovy(EnumTypKazualie.Vstup)
             ' Skips the standard editor; the entry dialog takes its place.
             nespusti = True
         End If

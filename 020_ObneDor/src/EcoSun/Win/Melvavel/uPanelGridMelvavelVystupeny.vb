@@ -13,7 +13,7 @@ Public Class uPanelGridMelvavelVystupeny
         ' Only top-level adds use the wizard; in a child panel the usual edit form opens.
         If EditMod = Fw.Win.EditMod.pridanie And MyBase.ParentPanel Is Nothing Then
             Dim nove As New NovaKazualia(oAplikaciaWin, Me)
-            nove.SpustNovy(ObneDor.EcoSun.Data.Melvavel.EnumTypKazualie.Faktura)
+            nove.SpustNovy(ObneDor.EcoSun.Data.Melvavel.EnumTypKazualie.Výstup)
 
             ' Stops the usual edit form.
             nespusti = True

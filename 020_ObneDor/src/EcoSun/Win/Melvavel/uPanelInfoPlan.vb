@@ -56,10 +56,10 @@ Public Class uPanelInfoPlan
             If lMelvavelKazualia.TypKazualie = EnumTypKazualie.Krst Then
                 lMelvavelPlanKazualie.Osoba = CType(lMelvavelKazualia, tMelvavelKrst).Osoba
                 lMelvavelPlanKazualie.MiestoKazualie = CType(lMelvavelKazualia, tMelvavelKrst).MiestoKrstu
-            ElseIf lMelvavelKazualia.TypKazualie = EnumTypKazualie.Konfirmacia Then
+            ElseIf lMelvavelKazualia.TypKazualie = EnumTypKazualie.Konfirmácia Then
                 lMelvavelPlanKazualie.Osoba = CType(lMelvavelKazualia, tMelvavelKonfirmacia).Osoba
                 lMelvavelPlanKazualie.MiestoKazualie = CType(lMelvavelKazualia, tMelvavelKonfirmacia).MiestoKonfirmacie
-            ElseIf lMelvavelKazualia.TypKazualie = EnumTypKazualie.Sobas Then
+            ElseIf lMelvavelKazualia.TypKazualie = EnumTypKazualie.Sobáš Then
                 ' For a wedding the plan's person is the groom.
                 lMelvavelPlanKazualie.Osoba = CType(lMelvavelKazualia, tMelvavelSobas).Zenich
                 lMelvavelPlanKazualie.MiestoKazualie = CType(lMelvavelKazualia, tMelvavelSobas).MiestoSobasa

@@ -68,34 +68,34 @@ Namespace SelneRix.Win.Melvavel
                 ' Each event type sets its persistent class and its own dialog. A type not listed
                 ' leaves x as Nothing, so no dialog opens.
                 Select Case lTypKazualie
-                    Case EnumTypKazualie.eplatba
+                    Case EnumTypKazualie.PlatbaCP
                         parm.EditObjectType = GetType(tMelvavelPlatba)
                         x = New EditMelvavelPlatby(parm)
-                    Case EnumTypKazualie.evstup
+                    Case EnumTypKazualie.Vstup
                         parm.EditObjectType = GetType(tMelvavelVstupeny)
                         x = New EditMelvavelVstupeny(parm)
-                    Case EnumTypKazualie.evystup
+                    Case EnumTypKazualie.Výstup
                         parm.EditObjectType = GetType(tMelvavelVystupeny)
                         x = New EditMelvavelVystupeny(parm)
-                    Case EnumTypKazualie.eodhlaseny
+                    Case EnumTypKazualie.Odhlásenie
                         parm.EditObjectType = GetType(tMelvavelOdhlaseny)
                         x = New EditMelvavelOdhlaseny(parm)
-                    Case EnumTypKazualie.eprihlaseny
+                    Case EnumTypKazualie.Prihlásenie
                         parm.EditObjectType = GetType(tMelvavelPrihlaseny)
                         x = New EditMelvavelPrihlaseny(parm)
-                    Case EnumTypKazualie.ekrst
+                    Case EnumTypKazualie.Krst
                         parm.EditObjectType = GetType(tMelvavelKrst)
                         x = New EditMelvavelKrst(parm)
-                    Case EnumTypKazualie.ekonfirmacia
+                    Case EnumTypKazualie.Konfirmácia
                         parm.EditObjectType = GetType(tMelvavelKonfirmacia)
                         x = New EditMelvavelKonfirmacia(parm)
-                    Case EnumTypKazualie.esobas
+                    Case EnumTypKazualie.Sobáš
                         parm.EditMod = EditMod.eNovy
                         parm.EditObjectType = GetType(tMelvavelSobase)
                         parm.ParentObject = osoba
                         parm.Commit = True
                         x = New EditVyberSobasiacich(parm)
-                    Case EnumTypKazualie.epohreb
+                    Case EnumTypKazualie.Pohreb
                         parm.EditObjectType = GetType(tMelvavelPohreb)
                         x = New EditMelvavelPohreb(parm)
                 End Select
@@ -104,7 +104,7 @@ Namespace SelneRix.Win.Melvavel
                     x.ShowDialog()
                     ' The grid is refreshed only when the dialog was confirmed.
                     If x.DialogResult = System.Windows.Forms.DialogResult.OK Then
-                        If lTypKazualie = EnumTypKazualie.esobas Then
+                        If lTypKazualie = EnumTypKazualie.Sobáš Then
                         End If
                         akypanel.RefreshGrid()
                     End If

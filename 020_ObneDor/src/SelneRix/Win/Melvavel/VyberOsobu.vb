@@ -51,7 +51,7 @@ Public Class VyberOsobu
                 lrCriteria = CriteriaOperator.Parse("ClenCirkvi = False")
             Case EnumTypKazualie.SvatnyObrad
                 lrCriteria = CriteriaOperator.Parse("ClenCirkvi = True")
-            Case EnumTypKazualie.Konfirmacia
+            Case EnumTypKazualie.Konfirmácia
                 lrCriteria = CriteriaOperator.Parse("ClenCirkvi = True ")
             Case EnumTypKazualie.DiamantoveSvadba
                 lrCriteria = CriteriaOperator.Parse("ClenCirkvi = True ")
