@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Melvavel
+Namespace EcoSun.Win.Melvavel
 
 Partial Class EditMelvavelPrihlaseny
     Inherits ObneDor.Fw.Win._frmEditDetail
@@ -12,8 +12,8 @@ Partial Class EditMelvavelPrihlaseny
         Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BLayoutControl2 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelInfoArchiv1 = New ObneDor.SelneRix.Win.Melvavel.uPanelInfoArchiv()
-        Me.UPanelGridFileSelneRix1 = New ObneDor.SelneRix.Win.Melvavel.uPanelGridFileSelneRix()
+        Me.UPanelInfoArchiv1 = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoArchiv()
+        Me.UPanelGridFileSelneRix1 = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
         Me.BLookUpEditXpcPovodnaCirkZbor = New ObneDor.Fw.Win.bLookUpEditXpc()
         Me.BEnumGridLookUpEditStav = New ObneDor.Fw.Win.bImageComboBoxEdit()
         Me.BDateEditDatumPrihlasenia = New ObneDor.Fw.Win.bDateEdit()
@@ -30,9 +30,9 @@ Partial Class EditMelvavelPrihlaseny
         Me.BTextEditMiestoNarodenia = New ObneDor.Fw.Win.bTextEdit()
         Me.BTextEditDatumNarodenia = New ObneDor.Fw.Win.bTextEdit()
         Me.BTextEditDieta = New ObneDor.Fw.Win.bTextEdit()
-        Me.UPnaleInfoAdresaOsobyPrechod = New ObneDor.SelneRix.Win.Melvavel.uPanelInfoAdresa()
-        Me.UPnaleInfoAdresaOsobyTrvala = New ObneDor.SelneRix.Win.Melvavel.uPanelInfoAdresa()
-        Me.UPnaleInfoDieta = New ObneDor.SelneRix.Win.Melvavel.uPanelInfoOsoba()
+        Me.UPnaleInfoAdresaOsobyPrechod = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoAdresa()
+        Me.UPnaleInfoAdresaOsobyTrvala = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoAdresa()
+        Me.UPnaleInfoDieta = New ObneDor.EcoSun.Win.Melvavel.uPanelInfoOsoba()
         Me.BSearchLookUpEditMiestoKonfirm = New ObneDor.Fw.Win.bSearchLookUpEditXno()
         Me.GridView9 = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.BSearchLookUpEditZapisal = New ObneDor.Fw.Win.bSearchLookUpEditXno()
