@@ -31,7 +31,7 @@ Partial Class EditCisDefPrehliadky
         Me.BImageComboBoxEditMierka = New ObneDor.Fw.Win.bImageComboBoxEdit()
         Me.BXtraTabControl1 = New ObneDor.Fw.Win.bXtraTabControl()
         Me.XtraTabPage1 = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.UPanelGridNahradenePrehliadky1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridNahradenePrehliadky()
+        Me.UPanelGridNahradenePrehliadky1 = New ObneDor.SelneRix.Win.Vtz.uPanelGridNahradenePrehliadky()
         Me.BEnumGridLookUpEditDruhZariadenia = New ObneDor.Fw.Win.bImageComboBoxEdit()
         Me.BEnumGridLookUpEditTypElektrickehoZariadenia = New ObneDor.Fw.Win.bImageComboBoxEdit()
         Me.BCheckEditVynechatNoveZariadenie = New ObneDor.Fw.Win.bCheckEdit()

@@ -18,7 +18,7 @@ Partial Class EditHydrantV3
 		Dim LookUpEditFunkcie7 As ObneDor.Fw.Win.LookUpEditFunkcie = New ObneDor.Fw.Win.LookUpEditFunkcie()
 		Dim LookUpEditFunkcie8 As ObneDor.Fw.Win.LookUpEditFunkcie = New ObneDor.Fw.Win.LookUpEditFunkcie()
 		Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-		Me.TechParamHydrantV31 = New ObneDor.EcoSun.Win.Vtz.TechParamHydrantV3()
+		Me.TechParamHydrantV31 = New ObneDor.SelneRix.Win.Vtz.TechParamHydrantV3()
 		Me.UPanelGridNedostatky = New ObneDor.EcoSun.Win.Vtz.uPanelGridZoznamNedostatkovV3()
 		Me.NahladHlavnehoObrazka1 = New ObneDor.EcoSun.Win.Vtz.NahladHlavnehoObrazkaVTZV3()
 		Me.BLookUpEditXnoDruhMerania = New ObneDor.Fw.Win.bLookUpEditXno()

@@ -45,7 +45,7 @@ Partial Class GridPoziarnaNadrzV3
         Me.UPanelGridPrehliadky1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadky()
         Me.UPanelGridPoziarneUzavery1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridPoziarneNadrzeV3()
         Me.UPanelGridNedostatky = New ObneDor.EcoSun.Win.Vtz.uPanelGridZoznamNedostatkovV3()
-        Me.PanelObrazky = New ObneDor.EcoSun.Win.Vtz.PanelObrazkyDrahaVTZV3()
+        Me.PanelObrazky = New ObneDor.SelneRix.Win.Vtz.PanelObrazkyDrahaVTZV3()
         Me.TechParamPoziarnaNadrzV31 = New ObneDor.EcoSun.Win.Vtz.TechParamPoziarnaNadrzV3()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItemTechParamPoziarnyUzaverV3 = New ObneDor.Fw.Win.bLayoutControlItem()
@@ -787,7 +787,7 @@ Partial Class GridPoziarnaNadrzV3
     Friend WithEvents LayoutControlGroup5 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents UPanelGridNedostatky As ObneDor.EcoSun.Win.Vtz.uPanelGridZoznamNedostatkovV3
-    Friend WithEvents PanelObrazky As ObneDor.EcoSun.Win.Vtz.PanelObrazkyDrahaVTZV3
+    Friend WithEvents PanelObrazky As ObneDor.SelneRix.Win.Vtz.PanelObrazkyDrahaVTZV3
     Friend WithEvents LayoutControlGroupObrazky As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItemObrazky As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlGroupTechnickeParametre As ObneDor.Fw.Win.bLayoutControlGroup

@@ -45,7 +45,7 @@ Partial Class GridPoziarnyUzaverV3
         Me.UPanelGridPrehliadky1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadky()
         Me.UPanelGridPoziarneUzavery1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridPoziarneUzavery()
         Me.UPanelGridNedostatky = New ObneDor.EcoSun.Win.Vtz.uPanelGridZoznamNedostatkovV3()
-        Me.PanelObrazky = New ObneDor.EcoSun.Win.Vtz.PanelObrazkyDrahaVTZV3()
+        Me.PanelObrazky = New ObneDor.SelneRix.Win.Vtz.PanelObrazkyDrahaVTZV3()
         Me.TechParamPoziarnyUzaverV31 = New ObneDor.EcoSun.Win.Vtz.TechParamPoziarnyUzaverV3()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItemTechParamPoziarnyUzaverV3 = New ObneDor.Fw.Win.bLayoutControlItem()

@@ -27,7 +27,7 @@ Partial Class GridPrehliadky
         Me.UPanelGridMeranieRozvadzac = New ObneDor.Fw.Win.uPanelGrid()
         Me.UPanelGridKontrola1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridKontrola()
         Me.UPanelGridPrehliadkyZariadeni = New ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadkyVsetky()
-        Me.UPanelGridMeranie1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridMeranie()
+        Me.UPanelGridMeranie1 = New ObneDor.SelneRix.Win.Vtz.uPanelGridMeranie()
         Me.UPanelGridNedostatky = New ObneDor.EcoSun.Win.Vtz.uPanelGridNedostatok()
         Me.UPanelGridPraca = New ObneDor.EcoSun.Win.Vtz.uPanelGridPraca()
         Me.RtFpanelPoznamky = New ObneDor.Fw.Win.RTFpanel()
@@ -670,7 +670,7 @@ Partial Class GridPrehliadky
     Friend WithEvents UPanelGridNedostatky As ObneDor.EcoSun.Win.Vtz.uPanelGridNedostatok
     Friend WithEvents LayoutControlGroup6 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents UPanelGridMeranie1 As ObneDor.EcoSun.Win.Vtz.uPanelGridMeranie
+    Friend WithEvents UPanelGridMeranie1 As ObneDor.SelneRix.Win.Vtz.uPanelGridMeranie
     Friend WithEvents LayoutControlGroup7 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents UPanelGridPrehliadkyZariadeni As ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadkyVsetky

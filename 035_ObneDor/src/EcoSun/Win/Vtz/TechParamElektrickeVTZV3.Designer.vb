@@ -28,7 +28,7 @@ Partial Class TechParamElektrickeVTZV3
         Me.TechParamElektrickeVTZ1 = New ObneDor.EcoSun.Win.Vtz.TechParamElektrickeVTZpV3()
         Me.SubFormCena1 = New ObneDor.EcoSun.Win.Vtz.subFormCena()
         Me.UPanelGridTechnickeParametre1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridTechnickeParametre()
-        Me.SubFormPodrobnosti1 = New ObneDor.EcoSun.Win.Vtz.subFormPodrobnostiV3()
+        Me.SubFormPodrobnosti1 = New ObneDor.SelneRix.Win.Vtz.subFormPodrobnostiV3()
         Me.LayoutControlItemPodrobnosti = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItemElektrickeParametre = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItemCena = New ObneDor.Fw.Win.bLayoutControlItem()
@@ -210,7 +210,7 @@ Partial Class TechParamElektrickeVTZV3
     End Sub
 
     Friend WithEvents BLayoutControlTechParamElektrickeVTZ As ObneDor.Fw.Win.bLayoutControl
-    Friend WithEvents SubFormPodrobnosti1 As ObneDor.EcoSun.Win.Vtz.subFormPodrobnostiV3
+    Friend WithEvents SubFormPodrobnosti1 As ObneDor.SelneRix.Win.Vtz.subFormPodrobnostiV3
     Friend WithEvents LayoutControlItemPodrobnosti As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents UPanelGridTechnickeParametre1 As ObneDor.EcoSun.Win.Vtz.uPanelGridTechnickeParametre

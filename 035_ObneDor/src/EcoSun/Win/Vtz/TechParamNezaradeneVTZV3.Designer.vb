@@ -23,7 +23,7 @@ Namespace EcoSun.Win.Vtz
             Me.components = New System.ComponentModel.Container()
             Me.BLayoutControlTechParamNezaradeneVTZ = New ObneDor.Fw.Win.bLayoutControl()
             Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
-            Me.SubFormPodrobnosti1 = New Global.ObneDor.EcoSun.Win.Vtz.subFormPodrobnostiV3()
+            Me.SubFormPodrobnosti1 = New Global.ObneDor.SelneRix.Win.Vtz.subFormPodrobnostiV3()
             Me.TechParamElektrickeVTZ1 = New Global.ObneDor.EcoSun.Win.Vtz.TechParamElektrickeVTZ()
             Me.SubFormCena1 = New Global.ObneDor.EcoSun.Win.Vtz.subFormCena()
             Me.UPanelGridTechnickeParametre1 = New Global.ObneDor.EcoSun.Win.Vtz.uPanelGridTechnickeParametreV3()

@@ -22,7 +22,7 @@ Partial Class TechParamPlynoveVTZV3
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.BLayoutControlTechParamElektrickeVTZ = New ObneDor.Fw.Win.bLayoutControl()
-        Me.SubFormPodrobnosti1 = New ObneDor.EcoSun.Win.Vtz.subFormPodrobnostiV3()
+        Me.SubFormPodrobnosti1 = New ObneDor.SelneRix.Win.Vtz.subFormPodrobnostiV3()
         Me.SubFormCena1 = New ObneDor.EcoSun.Win.Vtz.subFormCena()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItemPodrobnosti = New ObneDor.Fw.Win.bLayoutControlItem()

@@ -25,7 +25,7 @@ Partial Class TechParamTlakoveVTZV3
         Me.components = New System.ComponentModel.Container()
         Me.BLayoutControlTechParamTlakoveVTZ = New ObneDor.Fw.Win.bLayoutControl()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
-        Me.SubFormPodrobnosti1 = New ObneDor.EcoSun.Win.Vtz.subFormPodrobnostiV3()
+        Me.SubFormPodrobnosti1 = New ObneDor.SelneRix.Win.Vtz.subFormPodrobnostiV3()
         Me.TechParamTlakoveVTZ1 = New ObneDor.EcoSun.Win.Vtz.TechParamTlakoveVTZpV3()
         Me.SubFormCena1 = New ObneDor.EcoSun.Win.Vtz.subFormCena()
         Me.UPanelGridTechnickeParametre1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridTechnickeParametreV3()

@@ -23,7 +23,7 @@ Partial Class TechParamZdvihacieVTZV3
         Me.components = New System.ComponentModel.Container()
         Me.BLayoutControlTechParamZdvihacieVTZ = New ObneDor.Fw.Win.bLayoutControl()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
-        Me.SubFormPodrobnosti1 = New ObneDor.EcoSun.Win.Vtz.subFormPodrobnostiV3()
+        Me.SubFormPodrobnosti1 = New ObneDor.SelneRix.Win.Vtz.subFormPodrobnostiV3()
         Me.TechParamZdvihacieVTZ1 = New ObneDor.EcoSun.Win.Vtz.TechParamZdvihacieVTZParV3()
         Me.SubFormCena1 = New ObneDor.EcoSun.Win.Vtz.subFormCena()
         Me.UPanelGridTechnickeParametre1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridTechnickeParametreV3()
@@ -207,7 +207,7 @@ Partial Class TechParamZdvihacieVTZV3
 
     End Sub
     Friend WithEvents BLayoutControlTechParamZdvihacieVTZ As ObneDor.Fw.Win.bLayoutControl
-    Friend WithEvents SubFormPodrobnosti1 As ObneDor.EcoSun.Win.Vtz.subFormPodrobnostiV3
+    Friend WithEvents SubFormPodrobnosti1 As ObneDor.SelneRix.Win.Vtz.subFormPodrobnostiV3
     Friend WithEvents TechParamZdvihacieVTZ1 As ObneDor.EcoSun.Win.Vtz.TechParamZdvihacieVTZParV3
     Friend WithEvents SubFormCena1 As ObneDor.EcoSun.Win.Vtz.subFormCena
     Friend WithEvents UPanelGridTechnickeParametre1 As ObneDor.EcoSun.Win.Vtz.uPanelGridTechnickeParametreV3

@@ -22,17 +22,17 @@ Partial Class EditDrahaVTZV3
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(EditDrahaVTZV3))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.SubFormZariadenieVTZ1 = New ObneDor.SelneRix.Win.Vtz.subFormZariadenieVTZV3()
+        Me.SubFormZariadenieVTZ1 = New ObneDor.EcoSun.Win.Vtz.subFormZariadenieVTZV3()
         Me.BXtraTabControl1 = New ObneDor.Fw.Win.bXtraTabControl()
         Me.BXtraTabPagePrehliadky = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageNedostatky = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPagePoruchy = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageHarmonogram = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPagePripojZariad = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.SubFormPripojeneZariadeniaV31 = New ObneDor.SelneRix.Win.Vtz.subFormPripojeneZariadeniaV3()
+        Me.SubFormPripojeneZariadeniaV31 = New ObneDor.EcoSun.Win.Vtz.subFormPripojeneZariadeniaV3()
         Me.BXtraTabPageTechnickeParametre = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageTechPar = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.TechParamDrahaVTZV31 = New ObneDor.SelneRix.Win.Vtz.TechParamDrahaVTZV3()
+        Me.TechParamDrahaVTZV31 = New ObneDor.EcoSun.Win.Vtz.TechParamDrahaVTZV3()
         Me.BXtraTabPageObsluha = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPagePoznamky = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPagePrilohy = New ObneDor.Fw.Win.bXtraTabPage()
@@ -391,10 +391,10 @@ Partial Class EditDrahaVTZV3
     Friend WithEvents BXtraTabPageTechnickeParametre As ObneDor.Fw.Win.bXtraTabPage
     Friend WithEvents BXtraTabPageTechPar As ObneDor.Fw.Win.bXtraTabPage
     Friend WithEvents BXtraTabPagePripojZariad As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents TechParamDrahaVTZV31 As ObneDor.SelneRix.Win.Vtz.TechParamDrahaVTZV3
-    Friend WithEvents SubFormPripojeneZariadeniaV31 As ObneDor.SelneRix.Win.Vtz.subFormPripojeneZariadeniaV3
+    Friend WithEvents TechParamDrahaVTZV31 As ObneDor.EcoSun.Win.Vtz.TechParamDrahaVTZV3
+    Friend WithEvents SubFormPripojeneZariadeniaV31 As ObneDor.EcoSun.Win.Vtz.subFormPripojeneZariadeniaV3
     Friend WithEvents BXtraTabPageNedostatky As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents SubFormZariadenieVTZ1 As ObneDor.SelneRix.Win.Vtz.subFormZariadenieVTZV3
+    Friend WithEvents SubFormZariadenieVTZ1 As ObneDor.EcoSun.Win.Vtz.subFormZariadenieVTZV3
     Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
 End Class
 End Namespace

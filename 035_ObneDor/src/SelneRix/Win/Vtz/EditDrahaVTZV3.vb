@@ -6,7 +6,7 @@ Imports devex = DevExpress
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraGrid.Views.Grid
 Imports devexens = DevExpress.XtraEditors
-Imports dataSelneRix = ObneDor.SelneRix.Data
+Imports dataSelneRix = ObneDor.EcoSun.Data
 Imports DevExpress.XtraLayout
 Imports DevExpress.XtraLayout.Utils
 Imports DevExpress.Utils.Menu

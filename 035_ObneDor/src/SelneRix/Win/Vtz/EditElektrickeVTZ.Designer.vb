@@ -35,10 +35,10 @@ Partial Class EditElektrickeVTZ
         Me.BXtraTabPageDokumentacia = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageObsluha = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageMaterial = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.TechParamElektrickeVTZ1 = New ObneDor.SelneRix.Win.Vtz.TechParamElektrickeVTZ()
-        Me.SubFormPripojeneZariadenia1 = New ObneDor.SelneRix.Win.Vtz.subFormPripojeneZariadenia()
-        Me.SubFormPodrobnosti1 = New ObneDor.SelneRix.Win.Vtz.subFormPodrobnosti()
-        Me.SubFormZariadenieVTZ1 = New ObneDor.SelneRix.Win.Vtz.subFormZariadenieVTZ()
+        Me.TechParamElektrickeVTZ1 = New ObneDor.EcoSun.Win.Vtz.TechParamElektrickeVTZ()
+        Me.SubFormPripojeneZariadenia1 = New ObneDor.EcoSun.Win.Vtz.subFormPripojeneZariadenia()
+        Me.SubFormPodrobnosti1 = New ObneDor.EcoSun.Win.Vtz.subFormPodrobnosti()
+        Me.SubFormZariadenieVTZ1 = New ObneDor.EcoSun.Win.Vtz.subFormZariadenieVTZ()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItemZariadenie = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()
@@ -464,11 +464,11 @@ Partial Class EditElektrickeVTZ
     Friend WithEvents LayoutControlGroupTechnickeParametre As Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlGroupPripojeneZariadenia As Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlGroupCena As Fw.Win.bLayoutControlGroup
-    Friend WithEvents SubFormPripojeneZariadenia1 As ObneDor.SelneRix.Win.Vtz.subFormPripojeneZariadenia
-    Friend WithEvents SubFormPodrobnosti1 As ObneDor.SelneRix.Win.Vtz.subFormPodrobnosti
+    Friend WithEvents SubFormPripojeneZariadenia1 As ObneDor.EcoSun.Win.Vtz.subFormPripojeneZariadenia
+    Friend WithEvents SubFormPodrobnosti1 As ObneDor.EcoSun.Win.Vtz.subFormPodrobnosti
     Friend WithEvents LayoutControlItemPodrobnosti As Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlItemPripojeneZariadenia As Fw.Win.bLayoutControlItem
-    Friend WithEvents TechParamElektrickeVTZ1 As ObneDor.SelneRix.Win.Vtz.TechParamElektrickeVTZ
+    Friend WithEvents TechParamElektrickeVTZ1 As ObneDor.EcoSun.Win.Vtz.TechParamElektrickeVTZ
     Friend WithEvents LayoutControlItemTechnickeParametre As Fw.Win.bLayoutControlItem
     Friend WithEvents BXtraTabControl1 As Fw.Win.bXtraTabControl
     Friend WithEvents BXtraTabPagePrehliadky As Fw.Win.bXtraTabPage

@@ -7,7 +7,7 @@ Imports ObneDor.Fw.Win
 Imports DevExpress.XtraEditors.Repository
 Imports ObneDor.SelneRix.Data
 
-Namespace SelneRix.Win.Vtz
+Namespace EcoSun.Win.Vtz
 
 Partial Public Class EditHydrantV3
     Inherits EditZariadenieBase

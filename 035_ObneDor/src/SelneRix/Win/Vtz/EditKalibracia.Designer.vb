@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Vtz
+Namespace EcoSun.Win.Vtz
 Partial Class EditKalibracia
     Inherits EditZariadenieBase
 
@@ -29,12 +29,12 @@ Partial Class EditKalibracia
         Me.BLookUpEditXnoKategoriaZariadenia = New Fw.Win.bLookUpEditXno()
         Me.BTextEditRokVyrobyZariadenia = New Fw.Win.bTextEdit()
         Me.BLookUpEditXnoDruhMerania = New Fw.Win.bLookUpEditXno()
-        Me.UPanelGridPorucha = New ObneDor.SelneRix.Win.Vtz.uPanelGridPorucha()
-        Me.UPanelGridZoznamDokumetnacie1 = New ObneDor.SelneRix.Win.Vtz.uPanelGridZoznamDokumentacie()
-        Me.UPanelGridDefiniciaPrehliadky = New ObneDor.SelneRix.Win.Vtz.uPanelGridPrehliadky()
+        Me.UPanelGridPorucha = New ObneDor.EcoSun.Win.Vtz.uPanelGridPorucha()
+        Me.UPanelGridZoznamDokumetnacie1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridZoznamDokumentacie()
+        Me.UPanelGridDefiniciaPrehliadky = New ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadky()
         Me.BSimpleButtonDefiniciaPrehliadok = New Fw.Win.bSimpleButton()
         Me.BLookUpEditXnoSkupinaDruh = New Fw.Win.bLookUpEditXno()
-        Me.UPanelGridPolozkyZariadenia = New ObneDor.SelneRix.Win.Vtz.uPanelGridPolozkyZariadenia()
+        Me.UPanelGridPolozkyZariadenia = New ObneDor.EcoSun.Win.Vtz.uPanelGridPolozkyZariadenia()
         Me.BDateEditDatumZaradenia = New Fw.Win.bDateEdit()
         Me.BTextEditUmiestnenieText = New Fw.Win.bTextEdit()
         Me.BCheckEditVyhovujeStavu = New Fw.Win.bCheckEdit()
@@ -44,7 +44,7 @@ Partial Class EditKalibracia
         Me.BGridLookUpEditXnoPrevadzka = New Fw.Win.bGridLookUpEditXno()
         Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.BLookUpEditXnoDruhZariadenia = New Fw.Win.bLookUpEditXno()
-        Me.UPanelGridPrehliadky = New ObneDor.SelneRix.Win.Vtz.uPanelGridPrehliadky()
+        Me.UPanelGridPrehliadky = New ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadky()
         Me.RtFpanelPoznamka = New Fw.Win.RTFpanel()
         Me.UPanelGridFilePrilohy = New Fw.Win.uPanelGridFile()
         Me.BTextEditVyrobca = New Fw.Win.bTextEdit()

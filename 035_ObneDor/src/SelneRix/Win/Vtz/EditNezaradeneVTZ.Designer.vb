@@ -6,7 +6,7 @@ Imports ObneDor.Fw.Win
 Namespace SelneRix.Win.Vtz
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class EditNezaradeneVTZ
-    Inherits ObneDor.SelneRix.Win.Vtz.EditZariadenieBase
+    Inherits ObneDor.EcoSun.Win.Vtz.EditZariadenieBase
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -37,10 +37,10 @@ Partial Class EditNezaradeneVTZ
         Me.BXtraTabPageDokumentacia = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageObsluha = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageMaterial = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.TechParamElektrickeVTZ1 = New ObneDor.SelneRix.Win.Vtz.TechParamElektrickeVTZ()
-        Me.SubFormPripojeneZariadenia1 = New ObneDor.SelneRix.Win.Vtz.subFormPripojeneZariadenia()
-        Me.SubFormPodrobnosti1 = New ObneDor.SelneRix.Win.Vtz.subFormPodrobnosti()
-        Me.SubFormZariadenieVTZ1 = New ObneDor.SelneRix.Win.Vtz.subFormZariadenieVTZ()
+        Me.TechParamElektrickeVTZ1 = New ObneDor.EcoSun.Win.Vtz.TechParamElektrickeVTZ()
+        Me.SubFormPripojeneZariadenia1 = New ObneDor.EcoSun.Win.Vtz.subFormPripojeneZariadenia()
+        Me.SubFormPodrobnosti1 = New ObneDor.EcoSun.Win.Vtz.subFormPodrobnosti()
+        Me.SubFormZariadenieVTZ1 = New ObneDor.EcoSun.Win.Vtz.subFormZariadenieVTZ()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItemZariadenie = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()

@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Vtz
+Namespace EcoSun.Win.Vtz
 Partial Class EditPHP
     Inherits EditZariadenieBase
 
@@ -20,15 +20,15 @@ Partial Class EditPHP
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.BTextEditPoradoveCislo = New ObneDor.Fw.Win.bTextEdit()
         Me.BLookUpEditXnoDruhMerania = New ObneDor.Fw.Win.bLookUpEditXno()
-        Me.UPanelGridDefiniciaPrehliadok = New ObneDor.SelneRix.Win.Vtz.uPanelGridPrehliadky()
+        Me.UPanelGridDefiniciaPrehliadok = New ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadky()
         Me.BSimpleButtonDefiniciaPrehliadok = New ObneDor.Fw.Win.bSimpleButton()
         Me.BLookUpEditXnoSkupinaDruh = New ObneDor.Fw.Win.bLookUpEditXno()
-        Me.UPanelGridPorucha = New ObneDor.SelneRix.Win.Vtz.uPanelGridPorucha()
-        Me.UPanelGridZoznamDokumetnacie1 = New ObneDor.SelneRix.Win.Vtz.uPanelGridZoznamDokumentacie()
-        Me.UPanelGridPolozkyZariadenia1 = New ObneDor.SelneRix.Win.Vtz.uPanelGridPolozkyZariadenia()
+        Me.UPanelGridPorucha = New ObneDor.EcoSun.Win.Vtz.uPanelGridPorucha()
+        Me.UPanelGridZoznamDokumetnacie1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridZoznamDokumentacie()
+        Me.UPanelGridPolozkyZariadenia1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridPolozkyZariadenia()
         Me.BDateEditDatumVyroby = New ObneDor.Fw.Win.bDateEdit()
         Me.BDateEditDatumZaradenia = New ObneDor.Fw.Win.bDateEdit()
-        Me.UPanelGridPrehliadky1 = New ObneDor.SelneRix.Win.Vtz.uPanelGridPrehliadky()
+        Me.UPanelGridPrehliadky1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadky()
         Me.BCheckEditVyhovujePrevadzke = New ObneDor.Fw.Win.bCheckEdit()
         Me.BTextEditPopisStavu = New ObneDor.Fw.Win.bTextEdit()
         Me.BLookUpEditXnoStav = New ObneDor.Fw.Win.bLookUpEditXno()

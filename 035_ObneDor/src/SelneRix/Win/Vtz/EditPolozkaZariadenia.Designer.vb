@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Vtz
+Namespace EcoSun.Win.Vtz
 Partial Class EditPolozkaZariadenia
     Inherits ObneDor.Fw.Win._frmEditDetail
 
@@ -18,7 +18,7 @@ Partial Class EditPolozkaZariadenia
         Me.BLookUpEditXnoTechnickeParametre = New ObneDor.Fw.Win.bLookUpEditXno()
         Me.BCalcEditCena = New ObneDor.Fw.Win.bCalcEdit()
         Me.RtFpanelPoznamka = New ObneDor.Fw.Win.RTFpanel()
-        Me.UPanelGridPorucha1 = New ObneDor.SelneRix.Win.Vtz.uPanelGridPorucha()
+        Me.UPanelGridPorucha1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridPorucha()
         Me.BTextEditRokTlakovejSkusky = New ObneDor.Fw.Win.bTextEdit()
         Me.BLookUpEditXnoStav = New ObneDor.Fw.Win.bLookUpEditXno()
         Me.BTextEditCisloPolozky = New ObneDor.Fw.Win.bTextEdit()
@@ -68,7 +68,7 @@ Partial Class EditPolozkaZariadenia
         Me.LayoutControlItem3 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItem12 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.BLayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
-        Me.UPanelGridTechnickeParametre1 = New ObneDor.SelneRix.Win.Vtz.uPanelGridTechnickeParametre()
+        Me.UPanelGridTechnickeParametre1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridTechnickeParametre()
         Me.BLayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BarManagerEdit, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()

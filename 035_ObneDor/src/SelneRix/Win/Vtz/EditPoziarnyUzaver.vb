@@ -1,10 +1,10 @@
 Imports ObneDor.SelneRix.Data
-Imports ObneDor.SelneRix.Data.DatoveFunkcieVtz
+Imports ObneDor.EcoSun.Data.DatoveFunkcieVtz
 Imports ObneDor.Fw.Base.Systemove
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Vtz
+Namespace EcoSun.Win.Vtz
 Partial Public Class EditPoziarnyUzaver
     Inherits EditZariadenieBase
 

@@ -4,7 +4,7 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Vtz
+Namespace EcoSun.Win.Vtz
 Partial Public Class EditPoziarnyUzaverV3
     Inherits EditZariadenieBase
 

@@ -11,7 +11,7 @@ Imports System.ComponentModel
 Imports System.Windows.Forms
 
 
-Namespace SelneRix.Win.Vtz
+Namespace EcoSun.Win.Vtz
 Partial Public Class EditPoziarnyUzaverV3
    Inherits EditZariadenieBase
 
@@ -81,7 +81,7 @@ Partial Public Class EditPoziarnyUzaverV3
   ''' This is a typed view of EditObject for code that needs the fire-closure record. It returns the
   ''' same object, not a copy.
   ''' </summary>
-  Public ReadOnly Property EditObjectZariadenie As ObneDor.SelneRix.Data.tVtzPoziarnyUzaver
+  Public ReadOnly Property EditObjectZariadenie As ObneDor.EcoSun.Data.tVtzPoziarnyUzaver
     Get
 #Disable Warning BC42016
       ' BC42016 flags the implicit narrowing from EditObject to tVtzPoziarnyUzaver. If EditObject
@@ -111,7 +111,7 @@ Partial Public Class EditPoziarnyUzaverV3
     ' This runs in design mode too, after InitProperties in normal runs. CType throws
     ' InvalidCastException unless EditObject is a tVtzPoziarnyUzaver. If EditObject is Nothing,
     ' oPomocnyObjekt becomes Nothing.
-    oPomocnyObjekt = CType(EditObject, ObneDor.SelneRix.Data.tVtzPoziarnyUzaver)
+    oPomocnyObjekt = CType(EditObject, ObneDor.EcoSun.Data.tVtzPoziarnyUzaver)
   End Sub
 
 End Class

@@ -15,9 +15,9 @@ Namespace SelneRix.Win.Vtz
 Partial Public Class EditPrehliadkaVTZ
     Inherits ObneDor.Fw.Win._frmEditDetail
 
-    Public ReadOnly Property EditObjectPrehliadka As ObneDor.SelneRix.Data.tPrehliadka
+    Public ReadOnly Property EditObjectPrehliadka As ObneDor.EcoSun.Data.tPrehliadka
         Get
-            Return DirectCast(Me.EditObject, ObneDor.SelneRix.Data.tPrehliadka)
+            Return DirectCast(Me.EditObject, ObneDor.EcoSun.Data.tPrehliadka)
         End Get
     End Property
 
@@ -26,12 +26,12 @@ Partial Public Class EditPrehliadkaVTZ
     ''' parent that is not a tOrganizacia is expected to be a tZariadenie. With no parent, or an
     ''' organization parent, the result is 0.
     ''' </summary>
-    Public ReadOnly Property DruhVtz As ObneDor.SelneRix.Data.EnumDruhVTZ
+    Public ReadOnly Property DruhVtz As ObneDor.EcoSun.Data.EnumDruhVTZ
         Get
             If DataSpolFun.MaHodnotu(EditObjectPrehliadka.DruhVtz) AndAlso EditObjectPrehliadka.DruhVtz.ToString <> "0" Then
                 Return EditObjectPrehliadka.DruhVtz
-            ElseIf Me.ParentObject IsNot Nothing AndAlso Me.ParentObject.GetType IsNot GetType(ObneDor.SelneRix.Data.tOrganizacia) Then
-                Return DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tZariadenie).DruhVtz
+            ElseIf Me.ParentObject IsNot Nothing AndAlso Me.ParentObject.GetType IsNot GetType(ObneDor.EcoSun.Data.tOrganizacia) Then
+                Return DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tZariadenie).DruhVtz
             Else
                 Return 0
             End If
@@ -74,52 +74,52 @@ Partial Public Class EditPrehliadkaVTZ
             Me.InitLicense()
         End If
 
-        Me.BarBackgroundColor = ObneDor.SelneRix.Data.Konstanty.BackColorPrehliadka
+        Me.BarBackgroundColor = ObneDor.EcoSun.Data.Konstanty.BackColorPrehliadka
 
         'Vyplnit datove premenne nove vytvoreneho zaznamu
         If Me.EditObjectPrehliadka.Zariadenie Is Nothing AndAlso Me.ParentObject IsNot Nothing AndAlso Me.EditObjectPrehliadka.NovyZaznam Then
-            Me.EditObjectPrehliadka.Zariadenie = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tZariadenie)
+            Me.EditObjectPrehliadka.Zariadenie = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tZariadenie)
             ' The match is on the exact runtime type. A parent type not listed here sets only
             ' Zariadenie, without the type-specific reference.
             Select Case Me.ParentObject.GetType
-                Case GetType(ObneDor.SelneRix.Data.tVtzZariadenieElektricke)
-                    Me.EditObjectPrehliadka.ZariadenieElektricke = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tVtzZariadenieElektricke)
-                Case GetType(ObneDor.SelneRix.Data.tVtzZariadenieDraha)
-                    Me.EditObjectPrehliadka.ZariadenieDraha = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tVtzZariadenieDraha)
-                Case GetType(ObneDor.SelneRix.Data.tVtzZariadenieHydrant)
-                    Me.EditObjectPrehliadka.ZariadenieHydrant = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tVtzZariadenieHydrant)
-                Case GetType(ObneDor.SelneRix.Data.tVtzZariadenieKalibracia)
-                    Me.EditObjectPrehliadka.ZariadenieKalibracia = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tVtzZariadenieKalibracia)
-                Case GetType(ObneDor.SelneRix.Data.tVtzZariadenieNezaradene)
-                    Me.EditObjectPrehliadka.ZariadenieNezaradene = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tVtzZariadenieNezaradene)
-                Case GetType(ObneDor.SelneRix.Data.tVtzZariadeniePHP)
-                    Me.EditObjectPrehliadka.ZariadeniePHP = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tVtzZariadeniePHP)
-                Case GetType(ObneDor.SelneRix.Data.tVtzZariadeniePlynove)
-                    Me.EditObjectPrehliadka.ZariadeniePlynove = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tVtzZariadeniePlynove)
-                Case GetType(ObneDor.SelneRix.Data.tVtzZariadenieTlakove)
-                    Me.EditObjectPrehliadka.ZariadenieTlakove = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tVtzZariadenieTlakove)
-                Case GetType(ObneDor.SelneRix.Data.tVtzZariadenieZdvihacie)
-                    Me.EditObjectPrehliadka.ZariadenieZdvihacie = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tVtzZariadenieZdvihacie)
-                Case GetType(ObneDor.SelneRix.Data.tVtzPoziarnyUzaver)
-                    Me.EditObjectPrehliadka.PoziarnyUzaver = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tVtzPoziarnyUzaver)
+                Case GetType(ObneDor.EcoSun.Data.tVtzZariadenieElektricke)
+                    Me.EditObjectPrehliadka.ZariadenieElektricke = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tVtzZariadenieElektricke)
+                Case GetType(ObneDor.EcoSun.Data.tVtzZariadenieDraha)
+                    Me.EditObjectPrehliadka.ZariadenieDraha = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tVtzZariadenieDraha)
+                Case GetType(ObneDor.EcoSun.Data.tVtzZariadenieHydrant)
+                    Me.EditObjectPrehliadka.ZariadenieHydrant = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tVtzZariadenieHydrant)
+                Case GetType(ObneDor.EcoSun.Data.tVtzZariadenieKalibracia)
+                    Me.EditObjectPrehliadka.ZariadenieKalibracia = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tVtzZariadenieKalibracia)
+                Case GetType(ObneDor.EcoSun.Data.tVtzZariadenieNezaradene)
+                    Me.EditObjectPrehliadka.ZariadenieNezaradene = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tVtzZariadenieNezaradene)
+                Case GetType(ObneDor.EcoSun.Data.tVtzZariadeniePHP)
+                    Me.EditObjectPrehliadka.ZariadeniePHP = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tVtzZariadeniePHP)
+                Case GetType(ObneDor.EcoSun.Data.tVtzZariadeniePlynove)
+                    Me.EditObjectPrehliadka.ZariadeniePlynove = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tVtzZariadeniePlynove)
+                Case GetType(ObneDor.EcoSun.Data.tVtzZariadenieTlakove)
+                    Me.EditObjectPrehliadka.ZariadenieTlakove = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tVtzZariadenieTlakove)
+                Case GetType(ObneDor.EcoSun.Data.tVtzZariadenieZdvihacie)
+                    Me.EditObjectPrehliadka.ZariadenieZdvihacie = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tVtzZariadenieZdvihacie)
+                Case GetType(ObneDor.EcoSun.Data.tVtzPoziarnyUzaver)
+                    Me.EditObjectPrehliadka.PoziarnyUzaver = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tVtzPoziarnyUzaver)
             End Select
         End If
 
     End Sub
 
     Private Sub InitLicense()
-        If Not AplikaciaWin.SpolocneAppWin.LicenciaPocet(Me.EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tPrehliadka), String.Empty, Me, "AppVtzDemo", 50, Nothing) Then Exit Sub
+        If Not AplikaciaWin.SpolocneAppWin.LicenciaPocet(Me.EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tPrehliadka), String.Empty, Me, "AppVtzDemo", 50, Nothing) Then Exit Sub
     End Sub
 
     Private Sub InitProperties()
-        Dim strZariadenie As String = If(TypeOf Me.ParentObject Is ObneDor.SelneRix.Data.tZariadenie, " k " & DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tZariadenie)?.CelyNazov, "")
+        Dim strZariadenie As String = If(TypeOf Me.ParentObject Is ObneDor.EcoSun.Data.tZariadenie, " k " & DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tZariadenie)?.CelyNazov, "")
         Me.Text = "Prehliadka" & strZariadenie
         oPomocnyObjekt = DruhVtz
 
         'Datum planovaneho vykonu prehliadky
         Me.BindXpoTextEdit(SubFormPrehliadka1.BDateEditDatumPlan, "Termin")
 
-        Dim crlZodpovedni As CriteriaOperator = DataSpolfunSelneRix.DajCriteriaZodpovedni(DirectCast(Me.AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.Global.VtzZodpovedni)
+        Dim crlZodpovedni As CriteriaOperator = DataSpolfunSelneRix.DajCriteriaZodpovedni(DirectCast(Me.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.VtzZodpovedni)
         Me.BindXpoLookup(SubFormPrehliadka1.BLookUpEditXnoZodpovedny, "LoginMeno", DataSpolFun.XpColPlatniUzivatelia(Me.EditUnitOfWork, crlZodpovedni), "Zodpovedny!", "LoginMeno")
 
         'Kalendar, Pripomienka
@@ -131,9 +131,9 @@ Partial Public Class EditPrehliadkaVTZ
 
         ' The kind list is filtered by DruhVtz once, at init. A later change of DruhVtz does not
         ' refilter it.
-        Me.BindXpoLookup(SubFormPrehliadka1.BLookUpEditXnoDruhPrehliadky, "Nazov", New XPCollectionSun(Me.EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tDruhPrehliadky), CriteriaOperator.Parse("DruhVtz = ? ", Me.DruhVtz)), "DruhPrehliadky!", "Nazov")
+        Me.BindXpoLookup(SubFormPrehliadka1.BLookUpEditXnoDruhPrehliadky, "Nazov", New XPCollectionSun(Me.EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tDruhPrehliadky), CriteriaOperator.Parse("DruhVtz = ? ", Me.DruhVtz)), "DruhPrehliadky!", "Nazov")
 
-        Me.BindXpoLookup(SubFormPrehliadka1.BLookUpEditXnoVykonavatel, "Vykonavatel", New XPCollectionSun(Me.EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tVykonavatelPrehliadky)), "VykonavatelPrehliadky!", "Vykonavatel")
+        Me.BindXpoLookup(SubFormPrehliadka1.BLookUpEditXnoVykonavatel, "Vykonavatel", New XPCollectionSun(Me.EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tVykonavatelPrehliadky)), "VykonavatelPrehliadky!", "Vykonavatel")
 
         Me.BindXpoTextEdit(SubFormPrehliadka1.BTextEditPopisPrehliadky, "PopisPrehliadky")
 
@@ -145,9 +145,9 @@ Partial Public Class EditPrehliadkaVTZ
         'Platni pouzivatelia systemu
         Dim zoznamUzivatelov = Me.GetQuery(Of ObneDor.Fw.Data.tUzivatel)().Where(Function(uziv) uziv.Neplatny = False)
 
-        Dim zoznamOsob = Me.GetQuery(Of ObneDor.SelneRix.Data.tOsoba)().Where(Function(os) Not String.IsNullOrEmpty(os.Priezvisko))
+        Dim zoznamOsob = Me.GetQuery(Of ObneDor.EcoSun.Data.tOsoba)().Where(Function(os) Not String.IsNullOrEmpty(os.Priezvisko))
 
-        With DirectCast(AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.Global
+        With DirectCast(AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global
             ' 2 limits performers to persons of the own organization, and 3 limits them to
             ' revision technicians. Other values apply no extra filter.
             Select Case .SposobVykonavaniaPrehliadok
@@ -165,7 +165,7 @@ Partial Public Class EditPrehliadkaVTZ
 
         Me.BindXpoTextEdit(panelVykonaniePrehliadky.BTextEditPritomny, "Pritomny")
 
-        Me.BindXpoLookup(panelVykonaniePrehliadky.BLookUpEditXnoStav, "Nazov", New XPCollectionSun(Me.EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tStavZariadenia)), "StavZariadenia!", "Nazov")
+        Me.BindXpoLookup(panelVykonaniePrehliadky.BLookUpEditXnoStav, "Nazov", New XPCollectionSun(Me.EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tStavZariadenia)), "StavZariadenia!", "Nazov")
 
         Dim lRadioVyhovuje1 As Boolean = Me.EditObjectPrehliadka.Vyradene
         Dim lRadioVyhovuje As Boolean = Me.EditObjectPrehliadka.VyhovujePrevadzke
@@ -260,10 +260,10 @@ Partial Public Class EditPrehliadkaVTZ
 
                 ' Items come from the inspection's equipment, falling back to the parent for
                 ' records without equipment.
-                Dim lPar As ObneDor.SelneRix.Data.tZariadenie = Me.EditObjectPrehliadka.Zariadenie
+                Dim lPar As ObneDor.EcoSun.Data.tZariadenie = Me.EditObjectPrehliadka.Zariadenie
 
                 If lPar Is Nothing Then
-                    lPar = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tZariadenie)
+                    lPar = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tZariadenie)
                 End If
 
                 lPanel.InitAsChildEdit(lPar, "Polozky", Nothing, Me.AplikaciaWin, True, Nothing, True)
@@ -371,16 +371,16 @@ Partial Public Class EditPrehliadkaVTZ
 
     Private Sub FieldsFromParentZariadenie()
         ' An organization parent fills both organization fields and nothing else.
-        If Me.ParentObject IsNot Nothing AndAlso Me.ParentObject.GetType Is GetType(ObneDor.SelneRix.Data.tOrganizacia) Then
-            Me.EditObjectPrehliadka.Organizacia = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tOrganizacia)
-            Me.EditObjectPrehliadka.OrganizaciaPrehliadky = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tOrganizacia)
+        If Me.ParentObject IsNot Nothing AndAlso Me.ParentObject.GetType Is GetType(ObneDor.EcoSun.Data.tOrganizacia) Then
+            Me.EditObjectPrehliadka.Organizacia = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tOrganizacia)
+            Me.EditObjectPrehliadka.OrganizaciaPrehliadky = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tOrganizacia)
 
             Exit Sub
         End If
 
         ' Any other parent is expected to be a tZariadenie. Prevadzka and the organization are
         ' copied only when set on it.
-        Dim lpar As ObneDor.SelneRix.Data.tZariadenie = Me.ParentObject
+        Dim lpar As ObneDor.EcoSun.Data.tZariadenie = Me.ParentObject
 
         If lpar Is Nothing Then Exit Sub
         If lpar.Organizacia IsNot Nothing Then
@@ -420,7 +420,7 @@ Partial Public Class EditPrehliadkaVTZ
     End Sub
 
     Private Sub NaplnPoliaUlohy()
-        Me.EditObjectPrehliadka.PlanAktivita = DatoveFunkcieSelnerix.GetTypAktivityByNazov(ObneDor.SelneRix.Data.Konstanty.STR_TypUlohyPrehliadkyVtz, Me.EditUnitOfWork, True)
+        Me.EditObjectPrehliadka.PlanAktivita = DatoveFunkcieSelnerix.GetTypAktivityByNazov(ObneDor.EcoSun.Data.Konstanty.STR_TypUlohyPrehliadkyVtz, Me.EditUnitOfWork, True)
 
         Me.EditObjectPrehliadka.Zadanie = Me.GetTitle
         Me.EditObjectPrehliadka.PopisUlohy = Me.EditObjectPrehliadka.PopisPrehliadky
@@ -454,7 +454,7 @@ Partial Public Class EditPrehliadkaVTZ
 
         Dim dk As String = String.Empty
 
-        Dim lZariadenie As ObneDor.SelneRix.Data.tZariadenie
+        Dim lZariadenie As ObneDor.EcoSun.Data.tZariadenie
 
 
         ' In this mode the title is only the description, prefixed by the organization name when
@@ -470,14 +470,14 @@ Partial Public Class EditPrehliadkaVTZ
 
                 lZariadenie = Me.EditObjectPrehliadka.Zariadenie
 
-            ElseIf TypeOf (Me.ParentObject) Is ObneDor.SelneRix.Data.tZariadenie Then
-                lZariadenie = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tZariadenie)
+            ElseIf TypeOf (Me.ParentObject) Is ObneDor.EcoSun.Data.tZariadenie Then
+                lZariadenie = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tZariadenie)
             End If
 
             ' The title is assembled from up to six configured slots, VtzNazovPrehliadky1 to 6.
             ' Empty slots are skipped.
             For xx = 1 To 6
-                Dim lValue As Object = DirectCast(AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.Global.GetMemberValue("VtzNazovPrehliadky" & xx.ToString)
+                Dim lValue As Object = DirectCast(AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.GetMemberValue("VtzNazovPrehliadky" & xx.ToString)
 
                 If DataSpolFun.MaHodnotu(lValue) Then
 
@@ -532,7 +532,7 @@ Partial Public Class EditPrehliadkaVTZ
                     ' out empty. For example, slots 1 and 2 with separator " - " give "Prehliadka
                     ' - ABC - ".
                     If Not lUdaj = enumUdajePrehliadky.ziadny AndAlso Not xx = 6 Then
-                        dk = dk & DirectCast(AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.Global.VtzOddelovacUdajov
+                        dk = dk & DirectCast(AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.VtzOddelovacUdajov
                     End If
                 End If
             Next xx
@@ -553,7 +553,7 @@ Partial Public Class EditPrehliadkaVTZ
         ' The same visibility rules as NastavDokoncenie, but for the current state rather than the
         ' toggled one.
         If pom Then
-            If DirectCast(AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.Global.SposobVykonavaniaPrehliadok = 0 Then
+            If DirectCast(AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.SposobVykonavaniaPrehliadok = 0 Then
                 panelVykonaniePrehliadky.BLayoutControlItemVykonal.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                 panelVykonaniePrehliadky.BLayoutControlItemVykonalOsoba.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             Else
@@ -602,7 +602,7 @@ Partial Public Class EditPrehliadkaVTZ
     End Sub
 
     Private Sub PripravPripomienku()
-        Dim nud As Integer = DirectCast(Me.AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.Uzivatel.VtzPrehliadkyPripPocDniPred
+        Dim nud As Integer = DirectCast(Me.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Uzivatel.VtzPrehliadkyPripPocDniPred
         ' An explicit duration in the editor takes precedence, and the reminder date is then left
         ' untouched.
         If DataSpolFun.MaHodnotu(Me.SubFormPrehliadka1.DurationEditPrehliadka) Then Exit Sub ' zistenie ci je pripomienka zapnuta
@@ -619,7 +619,7 @@ Partial Public Class EditPrehliadkaVTZ
         If EditObjectPrehliadka.PripomienkaTermin = Nothing Then
             EditObjectPrehliadka.PripomienkaTermin = EditObjectPrehliadka.Termin.AddDays(nud)
         Else
-            If Not EditObjectPrehliadka.PripomienkaTermin = DirectCast(Me.EditObjectPrehliadka, ObneDor.SelneRix.Data.tUloha).Termin.AddDays(nud) Then
+            If Not EditObjectPrehliadka.PripomienkaTermin = DirectCast(Me.EditObjectPrehliadka, ObneDor.EcoSun.Data.tUloha).Termin.AddDays(nud) Then
                 EditObjectPrehliadka.PripomienkaTermin = EditObjectPrehliadka.Termin.AddDays(nud)
             End If
         End If
@@ -686,7 +686,7 @@ Partial Public Class EditPrehliadkaVTZ
         If Not lStav Then
             ' Setting 0 records the performer as a system user. Any other setting records a
             ' person.
-            If DirectCast(AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.Global.SposobVykonavaniaPrehliadok = 0 Then
+            If DirectCast(AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.SposobVykonavaniaPrehliadok = 0 Then
                 panelVykonaniePrehliadky.BLayoutControlItemVykonal.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                 panelVykonaniePrehliadky.BLayoutControlItemVykonalOsoba.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                 panelVykonaniePrehliadky.BLayoutControlItemVykonal.ContentVisible = True
@@ -720,7 +720,7 @@ Partial Public Class EditPrehliadkaVTZ
             panelVykonaniePrehliadky.BSimpleButtonVykonatPrehliadku.Text = "Zrušiť vykonanie prehliadky"
 
             ' Merania
-            If DirectCast(AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.Global.VtzMeraniaPriVykonaniPrehliadky Then
+            If DirectCast(AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.VtzMeraniaPriVykonaniPrehliadky Then
                 ' Measurements are copied from the equipment only when the inspection has none
                 ' yet, so re-completing never duplicates them.
                 If Me.EditObjectPrehliadka.Veliciny.Count = 0 Then
@@ -790,13 +790,13 @@ Partial Public Class EditPrehliadkaVTZ
 
         Dim KoneznyDatum As DevExpress.Xpo.SortProperty
 
-        Dim nasledujucePrehliadky As XPCollectionSun(Of ObneDor.SelneRix.Data.tPrehliadka)
-        Dim cisdef As XPCollectionSun(Of ObneDor.SelneRix.Data.tCisDefiniciePrehliadky)
-        Dim preh As ObneDor.SelneRix.Data.tPrehliadka
+        Dim nasledujucePrehliadky As XPCollectionSun(Of ObneDor.EcoSun.Data.tPrehliadka)
+        Dim cisdef As XPCollectionSun(Of ObneDor.EcoSun.Data.tCisDefiniciePrehliadky)
+        Dim preh As ObneDor.EcoSun.Data.tPrehliadka
 
         Dim nahrada = Nothing
-        Dim jed As ObneDor.SelneRix.Data.tCisDefiniciePrehliadky
-        Dim zar As ObneDor.SelneRix.Data.tZariadenie
+        Dim jed As ObneDor.EcoSun.Data.tCisDefiniciePrehliadky
+        Dim zar As ObneDor.EcoSun.Data.tZariadenie
         Dim dt As Date
         preh = Me.EditObjectPrehliadka
 
@@ -812,7 +812,7 @@ Partial Public Class EditPrehliadkaVTZ
 
         dt = preh.Datum
 
-        cisdef = New XPCollectionSun(Of ObneDor.SelneRix.Data.tCisDefiniciePrehliadky)(preh.Session, CriteriaOperator.Parse(String.Format("{0} = ? AND {1} = ?", "DruhVtz", "SkupinaVtz"), preh.DruhVtz, zar.Skupina))
+        cisdef = New XPCollectionSun(Of ObneDor.EcoSun.Data.tCisDefiniciePrehliadky)(preh.Session, CriteriaOperator.Parse(String.Format("{0} = ? AND {1} = ?", "DruhVtz", "SkupinaVtz"), preh.DruhVtz, zar.Skupina))
         KoneznyDatum = New DevExpress.Xpo.SortProperty("Datum", DevExpress.Xpo.DB.SortingDirection.Ascending)
 
         For Each jed In cisdef
@@ -827,21 +827,21 @@ Partial Public Class EditPrehliadkaVTZ
 
                     ' The link is looked up with this inspection's definition as the superior one
                     ' and the looped definition as the replaced one.
-                    nahrada = preh.Session.FindObject(Of ObneDor.SelneRix.Data.tNahradeniaPrehliadok)(CriteriaOperator.Parse(String.Format("{0} = ? AND {1} = ?", "NadradenaDefinicia", "NahradenaDefinicia"), preh.DefiniciaPrehliadky.Definicia, jed))
+                    nahrada = preh.Session.FindObject(Of ObneDor.EcoSun.Data.tNahradeniaPrehliadok)(CriteriaOperator.Parse(String.Format("{0} = ? AND {1} = ?", "NadradenaDefinicia", "NahradenaDefinicia"), preh.DefiniciaPrehliadky.Definicia, jed))
 
                     If Not nahrada Is Nothing Then
 
                         ' The inspection points to its equipment through a column that depends on
                         ' the equipment's table. The column name is therefore resolved from the
                         ' table name, not hard-coded.
-                        nasledujucePrehliadky = New XPCollectionSun(Of ObneDor.SelneRix.Data.tPrehliadka)(preh.Session,
+                        nasledujucePrehliadky = New XPCollectionSun(Of ObneDor.EcoSun.Data.tPrehliadka)(preh.Session,
                                                                                                         CriteriaOperator.Parse(String.Format("({0} = ? )", VtzHelper.GetColumnNameOfPrehliadka(zar.ClassInfo.Table.Name, "prehliadkacolumnname")) &
                                                                                                                                " AND DruhPrehliadky = ? AND Dokoncene = False",
                                                                                                                                zar, jed.DruhPrehliadky), KoneznyDatum)
 
                         For Each polozka In nasledujucePrehliadky
 
-                            Dim PrPri As ObneDor.SelneRix.Data.tPrehliadka = polozka
+                            Dim PrPri As ObneDor.EcoSun.Data.tPrehliadka = polozka
 
                             ' Every unfinished inspection of the replaced kind gets the same new
                             ' Termin: the completion date plus the replaced definition's Interval
@@ -894,7 +894,7 @@ Partial Public Class EditPrehliadkaVTZ
 
         ' One RichTextBox is reused. Assigning Rtf replaces its whole content, so text from the
         ' previous item does not carry over.
-        For Each zar As ObneDor.SelneRix.Data.tZariadenie In lPolozky
+        For Each zar As ObneDor.EcoSun.Data.tZariadenie In lPolozky
 
             ldf.Rtf = zar.Poznamka
             ldf.AppendText(vbCrLf & GetTitle())
@@ -921,7 +921,7 @@ Partial Public Class EditPrehliadkaVTZ
             ' The number part is the next free sequence for the DruhVtz abbreviation. The year
             ' comes from the current clock, not from Datum. For example, prefix EL with highest
             ' sort value 41 gives "EL-42/YYYY".
-            Dim s As String = GetMaxStringByPrefix(GetType(ObneDor.SelneRix.Data.tPrehliadka), "CisloRevSpravy", "CisloRevSpravySort", Me.EditObjectPrehliadka.DruhVtzSkratka, Me.AplikaciaData)
+            Dim s As String = GetMaxStringByPrefix(GetType(ObneDor.EcoSun.Data.tPrehliadka), "CisloRevSpravy", "CisloRevSpravySort", Me.EditObjectPrehliadka.DruhVtzSkratka, Me.AplikaciaData)
             s = Me.EditObjectPrehliadka.DruhVtzSkratka & "-" & s & "/" & Year(Now).ToString
 
             Me.EditObjectPrehliadka.CisloRevSpravy = s
@@ -937,13 +937,13 @@ Partial Public Class EditPrehliadkaVTZ
         Dim frm As EditReviznaSprava
 
         If Not lViewGetRow Is Nothing Then
-            Dim lUOW As ObneDor.SelneRix.Data.UnitOfWorkSelneRix
-            Dim lPrehliadkaCopy As ObneDor.SelneRix.Data.tPrehliadka
+            Dim lUOW As ObneDor.EcoSun.Data.UnitOfWorkEcoSun
+            Dim lPrehliadkaCopy As ObneDor.EcoSun.Data.tPrehliadka
 
             ' A fresh unit of work loads the inspection by Oid, so edits in the report form do not
             ' share the caller's session. The row is reloaded afterwards.
-            lUOW = New ObneDor.SelneRix.Data.UnitOfWorkSelneRix(oAplikaciaWin.AplikaciaData)
-            lPrehliadkaCopy = DirectCast(lUOW.GetObjectByKey(GetType(ObneDor.SelneRix.Data.tPrehliadka), lViewGetRow.Oid), ObneDor.SelneRix.Data.tPrehliadka)
+            lUOW = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
+            lPrehliadkaCopy = DirectCast(lUOW.GetObjectByKey(GetType(ObneDor.EcoSun.Data.tPrehliadka), lViewGetRow.Oid), ObneDor.EcoSun.Data.tPrehliadka)
             frm = New EditReviznaSprava(oAplikaciaWin, lPrehliadkaCopy)
 
             lViewGetRow.Reload()
@@ -970,7 +970,7 @@ Partial Public Class EditPrehliadkaVTZ
         If frm.existujeRS Then frm.Show()
     End Sub
 
-    Private Sub ZobrazReviznuSpravuPHP_AktualnyUOW(ByVal prehliadka As ObneDor.SelneRix.Data.tPrehliadka, ByVal oAplikaciaWin As ObneDor.Fw.Win.AplikaciaWin)
+    Private Sub ZobrazReviznuSpravuPHP_AktualnyUOW(ByVal prehliadka As ObneDor.EcoSun.Data.tPrehliadka, ByVal oAplikaciaWin As ObneDor.Fw.Win.AplikaciaWin)
         Dim lNazovReportu As String = String.Empty
 
         If Not prehliadka Is Nothing Then
@@ -983,7 +983,7 @@ Partial Public Class EditPrehliadkaVTZ
                 End If
             End If
 
-            Dim rp As ObneDor.Fw.Win.ReportPrehladBase = System.Activator.CreateInstance(oAplikaciaWin.SpolocneAppWin.TypReportu, ObneDor.Fw.Win.AplikaciaWin.MainForm, Nothing, GetType(ObneDor.SelneRix.Data.tPrehliadka), Me.EditCollection, lNazovReportu, Me.Name.ToString(), String.Empty, Nothing, False)
+            Dim rp As ObneDor.Fw.Win.ReportPrehladBase = System.Activator.CreateInstance(oAplikaciaWin.SpolocneAppWin.TypReportu, ObneDor.Fw.Win.AplikaciaWin.MainForm, Nothing, GetType(ObneDor.EcoSun.Data.tPrehliadka), Me.EditCollection, lNazovReportu, Me.Name.ToString(), String.Empty, Nothing, False)
             rp.ShowPreviewReport(Nothing, Nothing, False)
         End If
     End Sub
@@ -1117,7 +1117,7 @@ Partial Public Class EditPrehliadkaVTZ
         End If
     End Sub
     Sub panelPrace_ZmenaRiadku() Handles panelPrace.ZmenaRiadku
-        Dim lPolozky As ObneDor.Fw.Data.XPCollectionSun(Of ObneDor.SelneRix.Data.tPraca)
+        Dim lPolozky As ObneDor.Fw.Data.XPCollectionSun(Of ObneDor.EcoSun.Data.tPraca)
         lPolozky = Me.EditObjectPrehliadka.Prace
         If lPolozky Is Nothing Then Exit Sub
         panelVykonyPrac.BCalcEditPracaSpoluHod.EditValue = Me.EditObjectPrehliadka.PracaSpoluHod
@@ -1129,7 +1129,7 @@ Partial Public Class EditPrehliadkaVTZ
     End Sub
     Private Sub panelPrace_ZmenaGriduZEditFormu(EditForm As Form, PanelGrid As uPanelGrid, EditObject As XPObjectObneDor, EditObjektCommited As Boolean, SaveStatus As eSaveStatus) Handles panelPrace.ZmenaGriduZEditFormu
         If SaveStatus = eSaveStatus.Ulozene Then
-            Dim lPolozky As ObneDor.Fw.Data.XPCollectionSun(Of ObneDor.SelneRix.Data.tPraca)
+            Dim lPolozky As ObneDor.Fw.Data.XPCollectionSun(Of ObneDor.EcoSun.Data.tPraca)
             lPolozky = Me.EditObjectPrehliadka.Prace
             If lPolozky Is Nothing Then Exit Sub
             panelVykonyPrac.BCalcEditPracaSpoluHod.EditValue = Me.EditObjectPrehliadka.PracaSpoluHod
@@ -1142,20 +1142,20 @@ Partial Public Class EditPrehliadkaVTZ
     Private Sub NastavCelkovyStavZariadenia()
 
 
-        Dim zar As ObneDor.SelneRix.Data.tZariadenie
+        Dim zar As ObneDor.EcoSun.Data.tZariadenie
 
         zar = Me.EditObjectPrehliadka.Zariadenie
 
         If zar Is Nothing Then Exit Sub
 
-        Dim pre As XPCollectionSun(Of ObneDor.SelneRix.Data.tPrehliadka)
+        Dim pre As XPCollectionSun(Of ObneDor.EcoSun.Data.tPrehliadka)
 
         If Me.EditObjectPrehliadka.Dokoncene Then
 
             ' A retired device gets the retired state, is marked as not compliant and gets today's
             ' date. It is committed at once and the rest of the method is skipped.
             If Me.EditObjectPrehliadka.Vyradene Then
-                Dim XnoStav As ObneDor.SelneRix.Data.tStavZariadenia = DatoveFunkcieSelnerix.GetStavZariadeniaByNazov(ObneDor.SelneRix.Data.Konstanty.STR_ZariadenieVyradeneZPrevadzky, Me.EditUnitOfWork, True)
+                Dim XnoStav As ObneDor.EcoSun.Data.tStavZariadenia = DatoveFunkcieSelnerix.GetStavZariadeniaByNazov(ObneDor.EcoSun.Data.Konstanty.STR_ZariadenieVyradeneZPrevadzky, Me.EditUnitOfWork, True)
 
                 zar.Stav = XnoStav
                 zar.SetMemberValue("VyhovujePrevadzke", False)
@@ -1192,7 +1192,7 @@ Partial Public Class EditPrehliadkaVTZ
 
         End If
 
-        pre = New ObneDor.Fw.Data.XPCollectionSun(Of ObneDor.SelneRix.Data.tPrehliadka)(zar.Session, CriteriaOperator.Parse(String.Format("({0} = ? )", VtzHelper.GetColumnNameOfPrehliadka(zar.ClassInfo.Table.Name, "prehliadkacolumnname")) &
+        pre = New ObneDor.Fw.Data.XPCollectionSun(Of ObneDor.EcoSun.Data.tPrehliadka)(zar.Session, CriteriaOperator.Parse(String.Format("({0} = ? )", VtzHelper.GetColumnNameOfPrehliadka(zar.ClassInfo.Table.Name, "prehliadkacolumnname")) &
                                                                      " AND VyhovujePrevadzke = False AND Dokoncene = True", zar))
         If pre.Count > 0 AndAlso zar.GetMemberValue("VyhovujePrevadzke") = True Then
             zar.SetMemberValue("VyhovujePrevadzke", False)

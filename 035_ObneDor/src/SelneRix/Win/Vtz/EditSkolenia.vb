@@ -2,7 +2,7 @@ Imports ObneDor.Fw.Win.Global
 
 Imports ObneDor.Fw.Data
 
-Imports ObneDor.SelneRix.Data.DatoveFunkcieSelnerix
+Imports ObneDor.EcoSun.Data.DatoveFunkcieEcosun
 
 Imports DevExpress.Data.Filtering
 
@@ -14,7 +14,7 @@ Imports DevExpress.XtraScheduler
 
 Imports ObneDor.Fw.Base
 
-Namespace SelneRix.Win.Vtz
+Namespace EcoSun.Win.Vtz
 Partial Public Class EditSkolenia
 
 
@@ -40,7 +40,7 @@ Partial Public Class EditSkolenia
         End Get
     End Property
 
-    Public Overloads ReadOnly Property ObjektEditSkolenia() As SelneRix.Data.tSkolenia
+    Public Overloads ReadOnly Property ObjektEditSkolenia() As ObneDor.EcoSun.Data.tSkolenia
         Get
             Return Me.EditObject
         End Get
@@ -107,49 +107,49 @@ Partial Public Class EditSkolenia
 
     Private Sub InitProperties()
 
-        BindXpoGridLookup(BGridLookUpEditXnoOrganizacia, Data.tOrganizacia.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(Data.tOrganizacia)), Data.tSkolenia.Fields.SkoleniePreOrganizacia.PropertyName + "!", New String() {SelneRix.Data.tOrganizacia.Fields.Nazov.PropertyName, SelneRix.Data.tOrganizacia.Fields.PostovaAdresa.PropertyName}, 0)
+        BindXpoGridLookup(BGridLookUpEditXnoOrganizacia, Data.tOrganizacia.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(Data.tOrganizacia)), Data.tSkolenia.Fields.SkoleniePreOrganizacia.PropertyName + "!", New String() {ObneDor.EcoSun.Data.tOrganizacia.Fields.Nazov.PropertyName, ObneDor.EcoSun.Data.tOrganizacia.Fields.PostovaAdresa.PropertyName}, 0)
 
         Me.BGridLookUpEditXnoPrevadzka.jeViditelny = AplikaciaData.DajViditelnost("CrmModulyPrevadzky")
-        BindXpoGridLookup(BGridLookUpEditXnoPrevadzka, SelneRix.Data.tPrevadzka.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(SelneRix.Data.tPrevadzka)), SelneRix.Data.tSkolenia.Fields.Prevadzka.PropertyName + "!", New String() {SelneRix.Data.tPrevadzka.Fields.Nazov.PropertyName}, 0)
+        BindXpoGridLookup(BGridLookUpEditXnoPrevadzka, ObneDor.EcoSun.Data.tPrevadzka.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tPrevadzka)), ObneDor.EcoSun.Data.tSkolenia.Fields.Prevadzka.PropertyName + "!", New String() {ObneDor.EcoSun.Data.tPrevadzka.Fields.Nazov.PropertyName}, 0)
 
-        BindXpoLookup(BLookUpEditXnoDruhSkolenia, SelneRix.Data.tDruhSkolenia.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(SelneRix.Data.tDruhSkolenia)), SelneRix.Data.tSkolenia.Fields.DruhSkolenia.PropertyName + "!", New String() {SelneRix.Data.tDruhSkolenia.Fields.Nazov.PropertyName})
+        BindXpoLookup(BLookUpEditXnoDruhSkolenia, ObneDor.EcoSun.Data.tDruhSkolenia.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tDruhSkolenia)), ObneDor.EcoSun.Data.tSkolenia.Fields.DruhSkolenia.PropertyName + "!", New String() {ObneDor.EcoSun.Data.tDruhSkolenia.Fields.Nazov.PropertyName})
 
-        BindXpoDateEdit(BDateEditTerminSkolenia, SelneRix.Data.tSkolenia.Fields.Termin.PropertyName)
+        BindXpoDateEdit(BDateEditTerminSkolenia, ObneDor.EcoSun.Data.tSkolenia.Fields.Termin.PropertyName)
 
-        BindXpoLookup(BLookUpEditXnoOpakovaneSkolenie, SelneRix.Data.tCisDefiniciaSkolenia.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(SelneRix.Data.tCisDefiniciaSkolenia)), SelneRix.Data.tSkolenia.Fields.OpakovaneSkolenie.PropertyName + "!", New String() {SelneRix.Data.tCisDefiniciaSkolenia.Fields.Nazov.PropertyName, SelneRix.Data.tCisDefiniciaSkolenia.Fields.Skratka.PropertyName})
+        BindXpoLookup(BLookUpEditXnoOpakovaneSkolenie, ObneDor.EcoSun.Data.tCisDefiniciaSkolenia.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tCisDefiniciaSkolenia)), ObneDor.EcoSun.Data.tSkolenia.Fields.OpakovaneSkolenie.PropertyName + "!", New String() {ObneDor.EcoSun.Data.tCisDefiniciaSkolenia.Fields.Nazov.PropertyName, ObneDor.EcoSun.Data.tCisDefiniciaSkolenia.Fields.Skratka.PropertyName})
 
-        BindXpoLookup(BLookUpEditXnoZodpovedny, Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName, XpColPlatniUzivatelia(Me.EditUnitOfWork, Nothing), SelneRix.Data.tSkolenia.Fields.Zodpovedny.PropertyName + "!", New String() {Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName})
-        BindXpoDateEdit(BDateEditVyberDatumDo, SelneRix.Data.tSkolenia.Fields.DatumVyberuDo.PropertyName)
+        BindXpoLookup(BLookUpEditXnoZodpovedny, Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName, XpColPlatniUzivatelia(Me.EditUnitOfWork, Nothing), ObneDor.EcoSun.Data.tSkolenia.Fields.Zodpovedny.PropertyName + "!", New String() {Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName})
+        BindXpoDateEdit(BDateEditVyberDatumDo, ObneDor.EcoSun.Data.tSkolenia.Fields.DatumVyberuDo.PropertyName)
         BindXpoCheckEdit(BCheckEditDokoncene, Data.tSkolenia.Fields.Dokoncene.PropertyName)
-        BindXpoDateEdit(BDateEditDatumSkolenia, SelneRix.Data.tSkolenia.Fields.Datum.PropertyName)
-        BindXpoTextEdit(BTextEditZadanie, SelneRix.Data.tSkolenia.Fields.Zadanie.PropertyName)
+        BindXpoDateEdit(BDateEditDatumSkolenia, ObneDor.EcoSun.Data.tSkolenia.Fields.Datum.PropertyName)
+        BindXpoTextEdit(BTextEditZadanie, ObneDor.EcoSun.Data.tSkolenia.Fields.Zadanie.PropertyName)
 
-        BindXpoTextEdit(BMemoEditPopis, SelneRix.Data.tSkolenia.Fields.PopisUlohy.PropertyName)
+        BindXpoTextEdit(BMemoEditPopis, ObneDor.EcoSun.Data.tSkolenia.Fields.PopisUlohy.PropertyName)
 
-        BindXpoCheckEdit(BCheckEditKalendar, SelneRix.Data.tSkolenia.Fields.Kalendar.PropertyName)
+        BindXpoCheckEdit(BCheckEditKalendar, ObneDor.EcoSun.Data.tSkolenia.Fields.Kalendar.PropertyName)
 
         ' The subject and assignment editors share the Zadanie field, and the two description
         ' memos share PopisUlohy, so editing either one of a pair changes the same value.
-        BindXpoTextEdit(BTextEditPredmet, SelneRix.Data.tSkolenia.Fields.Zadanie.PropertyName)
+        BindXpoTextEdit(BTextEditPredmet, ObneDor.EcoSun.Data.tSkolenia.Fields.Zadanie.PropertyName)
 
-        BindXpoTextEdit(BMemoEditPopisSchodzky, SelneRix.Data.tSkolenia.Fields.PopisUlohy.PropertyName)
+        BindXpoTextEdit(BMemoEditPopisSchodzky, ObneDor.EcoSun.Data.tSkolenia.Fields.PopisUlohy.PropertyName)
 
-        BindXpoTextEdit(BTextEditMiesto, SelneRix.Data.tSkolenia.Fields.Miesto.PropertyName)
+        BindXpoTextEdit(BTextEditMiesto, ObneDor.EcoSun.Data.tSkolenia.Fields.Miesto.PropertyName)
 
-        BindXpoLookup(BLookUpEditXnoZodpovednyKalendar, Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName, XpColPlatniUzivatelia(Me.EditUnitOfWork, Nothing), SelneRix.Data.tSkolenia.Fields.Zodpovedny.PropertyName + "!", New String() {Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName})
-        BindXpoCheckEdit(BCheckEditCelodenna, SelneRix.Data.tSkolenia.Fields.CelyDen.PropertyName)
+        BindXpoLookup(BLookUpEditXnoZodpovednyKalendar, Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName, XpColPlatniUzivatelia(Me.EditUnitOfWork, Nothing), ObneDor.EcoSun.Data.tSkolenia.Fields.Zodpovedny.PropertyName + "!", New String() {Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName})
+        BindXpoCheckEdit(BCheckEditCelodenna, ObneDor.EcoSun.Data.tSkolenia.Fields.CelyDen.PropertyName)
 
-        BindXpoCheckEdit(Me.BCheckEditPripomienka, SelneRix.Data.tSkolenia.Fields.JePripomienka.PropertyName)
+        BindXpoCheckEdit(Me.BCheckEditPripomienka, ObneDor.EcoSun.Data.tSkolenia.Fields.JePripomienka.PropertyName)
         ' The duration is bound by hand with OnPropertyChanged, so the object gets each change at
         ' once instead of on validation.
         Me.DurationEditPripomienka.DataBindings.Add(New Binding(NameOf(Me.DurationEditPripomienka.EditValue), EditObject, "PripomienkaTrvanie", True, DataSourceUpdateMode.OnPropertyChanged))
 
-        BindXpoDateEdit(Me.BDateEditZaciatok, SelneRix.Data.tSkolenia.Fields.Termin.PropertyName)
+        BindXpoDateEdit(Me.BDateEditZaciatok, ObneDor.EcoSun.Data.tSkolenia.Fields.Termin.PropertyName)
         ' The date and time editors are bound to the same DateTime field. Either one edits a part
         ' of one value.
-        BindXpoTextEdit(BTimeEditZaciatok, SelneRix.Data.tSkolenia.Fields.Termin.PropertyName)
-        BindXpoDateEdit(Me.BDateEditKoniec, SelneRix.Data.tSkolenia.Fields.TerminDo.PropertyName)
-        BindXpoTextEdit(BTimeEditKoniec, SelneRix.Data.tSkolenia.Fields.TerminDo.PropertyName)
+        BindXpoTextEdit(BTimeEditZaciatok, ObneDor.EcoSun.Data.tSkolenia.Fields.Termin.PropertyName)
+        BindXpoDateEdit(Me.BDateEditKoniec, ObneDor.EcoSun.Data.tSkolenia.Fields.TerminDo.PropertyName)
+        BindXpoTextEdit(BTimeEditKoniec, ObneDor.EcoSun.Data.tSkolenia.Fields.TerminDo.PropertyName)
 
         ' The "t" mask is the current culture's short time pattern, so these editors show only the
         ' time part.
@@ -165,9 +165,9 @@ Partial Public Class EditSkolenia
     Private Sub SetGridPanels()
 
         ' Participants are edited in EditUcastnikSkolenia. Attachments are given no edit form.
-        Me.UPanelSkoleniaUcastnici.InitAsChildEdit(Me.EditObject, SelneRix.Data.tSkolenia.Fields.UcastniciSkolenia.PropertyName, GetType(EditUcastnikSkolenia), AplikaciaWin, True, Nothing, True)
+        Me.UPanelSkoleniaUcastnici.InitAsChildEdit(Me.EditObject, ObneDor.EcoSun.Data.tSkolenia.Fields.UcastniciSkolenia.PropertyName, GetType(EditUcastnikSkolenia), AplikaciaWin, True, Nothing, True)
 
-        Me.UPanelGridFile1.InitAsChildEdit(Me.EditObject, SelneRix.Data.tSkolenia.Fields.Prilohy.PropertyName, Nothing, AplikaciaWin, True, Nothing, True)
+        Me.UPanelGridFile1.InitAsChildEdit(Me.EditObject, ObneDor.EcoSun.Data.tSkolenia.Fields.Prilohy.PropertyName, Nothing, AplikaciaWin, True, Nothing, True)
 
     End Sub
 
@@ -188,7 +188,7 @@ Partial Public Class EditSkolenia
 
         Dim i As Integer
 
-        Dim navrat As SelneRix.Data.tSkoleniaUcastnici = Nothing
+        Dim navrat As ObneDor.EcoSun.Data.tSkoleniaUcastnici = Nothing
         ' DateTime.MinValue means no select-until date has been entered.
         If ObjektEditSkolenia.DatumVyberuDo = DateTime.MinValue Then
             Info.Vystraha("Pre výber účastníkov je potrebné zadať Výber do dátumu!")
@@ -211,7 +211,7 @@ Partial Public Class EditSkolenia
         ' Every current participant is marked cancelled first. The loop below reuses these rows as
         ' slots, and any row still marked cancelled at the end is deleted. After a run, the list
         ' holds exactly the due trainings found.
-        For Each ucastnikskolenia As SelneRix.Data.tSkoleniaUcastnici In ObjektEditSkolenia.UcastniciSkolenia
+        For Each ucastnikskolenia As ObneDor.EcoSun.Data.tSkoleniaUcastnici In ObjektEditSkolenia.UcastniciSkolenia
             ucastnikskolenia.Zruseny = True
         Next
 
@@ -220,13 +220,13 @@ Partial Public Class EditSkolenia
         ' This selects the repeated trainings that are not done, belong to the chosen training
         ' definition, fall due on or before the select-until date, and whose trained person
         ' belongs to the chosen organization.
-        Dim OpakovaneSkolenieCol As New XPCollectionSun(EditObject.Session, GetType(SelneRix.Data.tSkolenieOpakovane), CriteriaOperator.Parse("Dokoncene=? And Skolenie=? And Termin<=? AND OsobaSkolena.Organizacia=?", New Object() {False, CType(BLookUpEditXnoOpakovaneSkolenie.EditValue, SelneRix.Data.tCisDefiniciaSkolenia), BDateEditVyberDatumDo.EditValue, BGridLookUpEditXnoOrganizacia.EditValue}))
+        Dim OpakovaneSkolenieCol As New XPCollectionSun(EditObject.Session, GetType(ObneDor.EcoSun.Data.tSkolenieOpakovane), CriteriaOperator.Parse("Dokoncene=? And Skolenie=? And Termin<=? AND OsobaSkolena.Organizacia=?", New Object() {False, CType(BLookUpEditXnoOpakovaneSkolenie.EditValue, ObneDor.EcoSun.Data.tCisDefiniciaSkolenia), BDateEditVyberDatumDo.EditValue, BGridLookUpEditXnoOrganizacia.EditValue}))
 
         Dim skoleniaOid As Guid = ObjektEditSkolenia.Oid
 
-        For Each skolenieOpakovane As SelneRix.Data.tSkolenieOpakovane In OpakovaneSkolenieCol
+        For Each skolenieOpakovane As ObneDor.EcoSun.Data.tSkolenieOpakovane In OpakovaneSkolenieCol
 
-            navrat = New SelneRix.Data.tSkoleniaUcastnici(EditObject.Session)
+            navrat = New ObneDor.EcoSun.Data.tSkoleniaUcastnici(EditObject.Session)
             ' The sequence number is the current row count plus one. With three rows already in
             ' the list, the new row gets 4.
             navrat.PoradoveCislo = ObjektEditSkolenia.UcastniciSkolenia.Count + 1
@@ -236,7 +236,7 @@ Partial Public Class EditSkolenia
 
             ' A row of this training that is still marked cancelled is reused and overwritten,
             ' rather than a new row being added.
-            Dim skoleniUcastnicOneoffStorno As SelneRix.Data.tSkoleniaUcastnici = ObjektEditSkolenia.UcastniciSkolenia.NajdiObjekt(CriteriaOperator.Parse("Skolenia.Oid=? and Zruseny=?", New Object() {skoleniaOid, True}))
+            Dim skoleniUcastnicOneoffStorno As ObneDor.EcoSun.Data.tSkoleniaUcastnici = ObjektEditSkolenia.UcastniciSkolenia.NajdiObjekt(CriteriaOperator.Parse("Skolenia.Oid=? and Zruseny=?", New Object() {skoleniaOid, True}))
 
             If skoleniUcastnicOneoffStorno IsNot Nothing Then
                 skoleniUcastnicOneoffStorno.Zruseny = False
@@ -258,7 +258,7 @@ Partial Public Class EditSkolenia
         ' enumeration of the collection is touched while rows are removed.
         While b
 
-            Dim SkoleniaUcastnici As SelneRix.Data.tSkoleniaUcastnici = ObjektEditSkolenia.UcastniciSkolenia.NajdiObjekt(CriteriaOperator.Parse("Zruseny=?", New Object() {True}))
+            Dim SkoleniaUcastnici As ObneDor.EcoSun.Data.tSkoleniaUcastnici = ObjektEditSkolenia.UcastniciSkolenia.NajdiObjekt(CriteriaOperator.Parse("Zruseny=?", New Object() {True}))
 
             If SkoleniaUcastnici IsNot Nothing Then
                 SkoleniaUcastnici.Delete()
@@ -275,8 +275,8 @@ Partial Public Class EditSkolenia
         If ParentObject IsNot Nothing Then
             ' The type must match exactly, so a subclass of tOrganizacia is not taken as the
             ' parent organization.
-            If ParentObject.GetType() Is GetType(SelneRix.Data.tOrganizacia) Then
-                ObjektEditSkolenia.Organizacia = DirectCast(ParentObject, SelneRix.Data.tOrganizacia)
+            If ParentObject.GetType() Is GetType(ObneDor.EcoSun.Data.tOrganizacia) Then
+                ObjektEditSkolenia.Organizacia = DirectCast(ParentObject, ObneDor.EcoSun.Data.tOrganizacia)
                 BGridLookUpEditXnoOrganizacia.EditValue = ObjektEditSkolenia.Organizacia
                 BGridLookUpEditXnoOrganizacia.Enabled = False
             End If
@@ -289,20 +289,20 @@ Partial Public Class EditSkolenia
 
 
     Private Sub NaplnPoliaUlohy()
-        ObjektEditSkolenia.PlanAktivita = GetTypAktivityByNazov(SelneRix.Data.Konstanty.STR_TypUlohySkolenieVtz, EditUnitOfWork, True)
+        ObjektEditSkolenia.PlanAktivita = GetTypAktivityByNazov(ObneDor.EcoSun.Data.Konstanty.STR_TypUlohySkolenieVtz, EditUnitOfWork, True)
         ' This runs after FieldsFromParentZariadenie, so Organizacia ends up holding
         ' SkoleniePreOrganizacia and overwrites the parent organization set there.
         ObjektEditSkolenia.Organizacia = ObjektEditSkolenia.SkoleniePreOrganizacia
     End Sub
 
     Private Sub NovyZaznam()
-        Dim vlastnaOrganizacia As SelneRix.Data.tOrganizacia = Nothing
+        Dim vlastnaOrganizacia As ObneDor.EcoSun.Data.tOrganizacia = Nothing
 
         Dim oid As Guid
 
-        If CType(AplikaciaData, SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.Global.VlastnaOrganizacia IsNot Nothing Then
-            oid = CType(AplikaciaData, SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.Global.VlastnaOrganizacia.Oid
-            vlastnaOrganizacia = EditObject.Session.FindObject(Of SelneRix.Data.tOrganizacia)(CriteriaOperator.Parse("Oid=?", oid))
+        If CType(AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia IsNot Nothing Then
+            oid = CType(AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia.Oid
+            vlastnaOrganizacia = EditObject.Session.FindObject(Of ObneDor.EcoSun.Data.tOrganizacia)(CriteriaOperator.Parse("Oid=?", oid))
         End If
 
 

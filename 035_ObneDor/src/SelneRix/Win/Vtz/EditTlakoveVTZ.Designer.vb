@@ -23,7 +23,7 @@ Partial Class EditTlakoveVTZ
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(EditTlakoveVTZ))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.TechParamTlakoveVTZ1 = New ObneDor.SelneRix.Win.Vtz.TechParamTlakoveVTZ()
+        Me.TechParamTlakoveVTZ1 = New ObneDor.EcoSun.Win.Vtz.TechParamTlakoveVTZ()
         Me.BXtraTabControl1 = New ObneDor.Fw.Win.bXtraTabControl()
         Me.BXtraTabPagePrehliadky = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPagePoruchy = New ObneDor.Fw.Win.bXtraTabPage()
@@ -37,9 +37,9 @@ Partial Class EditTlakoveVTZ
         Me.BXtraTabPageDokumentacia = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageObsluha = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageMaterial = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.SubFormPripojeneZariadenia1 = New ObneDor.SelneRix.Win.Vtz.subFormPripojeneZariadenia()
-        Me.SubFormPodrobnosti1 = New ObneDor.SelneRix.Win.Vtz.subFormPodrobnosti()
-        Me.SubFormZariadenieVTZ1 = New ObneDor.SelneRix.Win.Vtz.subFormZariadenieVTZ()
+        Me.SubFormPripojeneZariadenia1 = New ObneDor.EcoSun.Win.Vtz.subFormPripojeneZariadenia()
+        Me.SubFormPodrobnosti1 = New ObneDor.EcoSun.Win.Vtz.subFormPodrobnosti()
+        Me.SubFormZariadenieVTZ1 = New ObneDor.EcoSun.Win.Vtz.subFormZariadenieVTZ()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItemZariadenie = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()
@@ -477,7 +477,7 @@ Partial Class EditTlakoveVTZ
     End Sub
 
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
-    Friend WithEvents SubFormZariadenieVTZ1 As ObneDor.SelneRix.Win.Vtz.subFormZariadenieVTZ
+    Friend WithEvents SubFormZariadenieVTZ1 As ObneDor.EcoSun.Win.Vtz.subFormZariadenieVTZ
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItemZariadenie As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
@@ -485,8 +485,8 @@ Partial Class EditTlakoveVTZ
     Friend WithEvents LayoutControlGroupTechnickeParametre As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlGroupPripojeneZariadenia As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlGroupCena As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents SubFormPripojeneZariadenia1 As ObneDor.SelneRix.Win.Vtz.subFormPripojeneZariadenia
-    Friend WithEvents SubFormPodrobnosti1 As ObneDor.SelneRix.Win.Vtz.subFormPodrobnosti
+    Friend WithEvents SubFormPripojeneZariadenia1 As ObneDor.EcoSun.Win.Vtz.subFormPripojeneZariadenia
+    Friend WithEvents SubFormPodrobnosti1 As ObneDor.EcoSun.Win.Vtz.subFormPodrobnosti
     Friend WithEvents LayoutControlItemPodrobnosti As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlItemPripojeneZariadenia As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BXtraTabControl1 As ObneDor.Fw.Win.bXtraTabControl
@@ -501,7 +501,7 @@ Partial Class EditTlakoveVTZ
     Friend WithEvents BXtraTabPageDokumentacia As ObneDor.Fw.Win.bXtraTabPage
     Friend WithEvents BXtraTabPageObsluha As ObneDor.Fw.Win.bXtraTabPage
     Friend WithEvents BXtraTabPageMaterial As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents TechParamTlakoveVTZ1 As ObneDor.SelneRix.Win.Vtz.TechParamTlakoveVTZ
+    Friend WithEvents TechParamTlakoveVTZ1 As ObneDor.EcoSun.Win.Vtz.TechParamTlakoveVTZ
     Friend WithEvents LayoutControlItemTechnickeParametre As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BXtraTabPageBezpecnostnePrislusenstvo As ObneDor.Fw.Win.bXtraTabPage
     Friend WithEvents SplitterItem1 As ObneDor.Fw.Win.bSplitterItem

@@ -16,7 +16,7 @@ Namespace SelneRix.Win.Vtz
 Public Class EditVyberHarmonogramRevizii
 
 #Region "Vstupne premenne"
-    Private EditUnitOfWork As ObneDor.SelneRix.Data.UnitOfWorkSelneRix
+    Private EditUnitOfWork As ObneDor.EcoSun.Data.UnitOfWorkEcoSun
     Private VolanyPanel As uPanelGrid
     Private EditCollection As XPCollectionSun
     Private EditObject As XPObjectObneDor
@@ -98,7 +98,7 @@ Public Class EditVyberHarmonogramRevizii
 
         ' The name, address, web and e-mail of this organization fill the heading in columns F to
         ' J.
-        Dim lOrganizaciaKlient As tOrganizacia = DirectCast(EditUnitOfWork.AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.Global.VlastnaOrganizacia
+        Dim lOrganizaciaKlient As tOrganizacia = DirectCast(EditUnitOfWork.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
         Dim lPocetZariadeni As Integer
         Dim lSort As SortingCollection = New SortingCollection
         Dim ldoZariadenia As CriteriaOperator
@@ -445,7 +445,7 @@ Public Class EditVyberHarmonogramRevizii
                 If lDatumPrehliadky = Nothing Then
                     lPrehliadka = Nothing
                 Else
-                    lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.SelneRix.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
+                    lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.EcoSun.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
                 End If
 
                 '--- pokiaľ neexistuje dokončená prehliadka, zoberieme aspoň nedokončenú
@@ -457,7 +457,7 @@ Public Class EditVyberHarmonogramRevizii
                     If lDatumPrehliadky = Nothing Then
                         lPrehliadka = Nothing
                     Else
-                        lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.SelneRix.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Termin = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
+                        lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.EcoSun.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Termin = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
                     End If
 
                 End If
@@ -547,7 +547,7 @@ Public Class EditVyberHarmonogramRevizii
                             ' A planned date is fine when a finished inspection of this definition
                             ' exists on or after it. A past date with no such inspection is shown
                             ' in red.
-                            lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.SelneRix.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum >= ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
+                            lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.EcoSun.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum >= ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
 
                             '-- ak dátum je neskorší ako dnešný deň alebo sa našla prehliadka, tak ok
                             If lPrehliadka Is Nothing AndAlso lDatumPrehliadky <= Today Then
@@ -622,7 +622,7 @@ Public Class EditVyberHarmonogramRevizii
         Dim lPocetRiadkov As Integer = 1
         Dim lPocStlpcov As Integer = 0
 
-        Dim lOrganizaciaKlient As tOrganizacia = DirectCast(EditUnitOfWork.AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.Global.VlastnaOrganizacia
+        Dim lOrganizaciaKlient As tOrganizacia = DirectCast(EditUnitOfWork.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
         Dim lPocetZariadeni As Integer
         Dim lSort As SortingCollection = New SortingCollection
         Dim ldoZariadenia As CriteriaOperator
@@ -995,7 +995,7 @@ Public Class EditVyberHarmonogramRevizii
                 If lDatumPrehliadky = Nothing Then
                     lPrehliadka = Nothing
                 Else
-                    lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.SelneRix.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
+                    lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.EcoSun.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
                 End If
 
                 '--- pokiaľ neexistuje dokončená prehliadka, zoberieme aspoň nedokončenú
@@ -1005,7 +1005,7 @@ Public Class EditVyberHarmonogramRevizii
                     If lDatumPrehliadky = Nothing Then
                         lPrehliadka = Nothing
                     Else
-                        lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.SelneRix.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Termin = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
+                        lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.EcoSun.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Termin = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
                     End If
 
                 End If
@@ -1115,7 +1115,7 @@ Public Class EditVyberHarmonogramRevizii
                             If lDatumPrehliadky.Year = lRok Then
                                 lWsh.Cells(lPocetRiadkovPrehliadok, 11 + lPocetPrehliadok).Value = lDatumPrehliadky.ToString("dd.MM.")
 
-                                lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.SelneRix.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum >= ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
+                                lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.EcoSun.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum >= ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
 
                                 '-- ak dátum je neskorší ako dnešný deň alebo sa našla prehliadka, tak ok
                                 If lPrehliadka Is Nothing AndAlso lDatumPrehliadky <= Today Then

@@ -25,7 +25,7 @@ Partial Class GridCisDefiniciaSkolenia
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.UPanelSkupinaSkoleni = New ObneDor.SelneRix.Win.Vtz.uPanelGridSkupinaSkoleni()
         Me.UPanelDruhSkolenia = New ObneDor.SelneRix.Win.Vtz.uPanelGridDruhSkolenia()
-        Me.UPanelGridCisDefiniciaSkolenia = New ObneDor.SelneRix.Win.Vtz.uPanelGridCisDefSkolenia()
+        Me.UPanelGridCisDefiniciaSkolenia = New ObneDor.EcoSun.Win.Vtz.uPanelGridCisDefSkolenia()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.SplitterItem1 = New ObneDor.Fw.Win.bSplitterItem()

@@ -36,7 +36,7 @@ Partial Class GridNezaradeneVTZV3
         Me.BXtraTabPageMaterial = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageNedostatky = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageObrazky = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.UPanelGridZariadenieNezaradene = New ObneDor.SelneRix.Win.Vtz.uPanelGridZariadenieNezaradene()
+        Me.UPanelGridZariadenieNezaradene = New ObneDor.EcoSun.Win.Vtz.uPanelGridZariadenieNezaradene()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()
@@ -322,7 +322,7 @@ Partial Class GridNezaradeneVTZV3
     Friend WithEvents BXtraTabControl1 As ObneDor.Fw.Win.bXtraTabControl
     Friend WithEvents BXtraTabPagePrehliadky As ObneDor.Fw.Win.bXtraTabPage
     Friend WithEvents BXtraTabPagePoruchy As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents UPanelGridZariadenieNezaradene As ObneDor.SelneRix.Win.Vtz.uPanelGridZariadenieNezaradene
+    Friend WithEvents UPanelGridZariadenieNezaradene As ObneDor.EcoSun.Win.Vtz.uPanelGridZariadenieNezaradene
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BXtraTabPagePrilohy As ObneDor.Fw.Win.bXtraTabPage

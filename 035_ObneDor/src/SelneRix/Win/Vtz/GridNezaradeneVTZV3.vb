@@ -49,7 +49,7 @@ Public Class GridNezaradeneVTZV3
 
         ' MainCollection stays Nothing until Load runs; the notes tab passes it on, so pages must
         ' not be initialised before Load.
-        MainCollection = New ObneDor.Fw.Data.XPServerCollectionSourceSun(uow, GetType(ObneDor.SelneRix.Data.tVtzZariadenieNezaradene))
+        MainCollection = New ObneDor.Fw.Data.XPServerCollectionSourceSun(uow, GetType(ObneDor.EcoSun.Data.tVtzZariadenieNezaradene))
 
         UPanelGridZariadenieNezaradene.InitAsParent(MainCollection, GetType(EditNezaradeneVTZV3), AplikaciaWin, False, False)
     End Sub

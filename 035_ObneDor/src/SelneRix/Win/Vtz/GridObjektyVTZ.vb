@@ -50,16 +50,16 @@ Public Class GridObjektyVTZ
     End Sub
 
     Private Sub GridObjekty_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim lUow As New ObneDor.SelneRix.Data.UnitOfWorkSelneRix(Me.AplikaciaData)
+        Dim lUow As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(Me.AplikaciaData)
 
         Dim lCollectionSourceUmiestnenie As Fw.Data.XPServerCollectionSourceSun
 
         ' The site grid reads tUmiestnenie through the unit of work created for this load.
-        lCollectionSourceUmiestnenie = New Fw.Data.XPServerCollectionSourceSun(lUow, GetType(ObneDor.SelneRix.Data.tUmiestnenie))
+        lCollectionSourceUmiestnenie = New Fw.Data.XPServerCollectionSourceSun(lUow, GetType(ObneDor.EcoSun.Data.tUmiestnenie))
 
         ' Values 0 and 1 both open EditObjekt and 2 opens EditUmiestnenieVtz. Any other value
         ' skips InitAsParent, yet the device panels below still attach to this panel.
-        Select Case CType(Me.AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.Global.TypVzhladuVTZ
+        Select Case CType(Me.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.TypVzhladuVTZ
             Case 0
                 Me.UPanelGridUmiestnenie.InitAsParent(lCollectionSourceUmiestnenie, GetType(Vtz.EditObjekt), Me.AplikaciaWin, False, False)
             Case 1

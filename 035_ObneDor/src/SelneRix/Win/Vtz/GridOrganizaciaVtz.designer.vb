@@ -24,13 +24,13 @@ Partial Class GridOrganizaciaVtz
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridOrganizaciaVtz))
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridPrehliadky = New ObneDor.SelneRix.Win.Vtz.uPanelGridPrehliadky()
-        Me.UPanelGridObjekt = New ObneDor.SelneRix.Win.Vtz.uPanelGridObjekt()
+        Me.UPanelGridPrehliadky = New ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadky()
+        Me.UPanelGridObjekt = New ObneDor.EcoSun.Win.Vtz.uPanelGridObjekt()
         Me.UPanelGridZariadenie = New ObneDor.SelneRix.Win.Vtz.uPanelGridZariadenie()
         Me.UPanelGridSkolenie = New ObneDor.SelneRix.Win.Vtz.uPanelGridSkolenie()
-        Me.UPanelGridOpravnenieOrganizacia = New ObneDor.SelneRix.Win.Vtz.uPanelGridOpravnenieOrganizacia()
-        Me.UPanelGridPorucha = New ObneDor.SelneRix.Win.Vtz.uPanelGridPorucha()
-        Me.UPanelGridPrilohy = New ObneDor.SelneRix.Win.Vtz.uPanelGridFileSelneRix()
+        Me.UPanelGridOpravnenieOrganizacia = New ObneDor.EcoSun.Win.Vtz.uPanelGridOpravnenieOrganizacia()
+        Me.UPanelGridPorucha = New ObneDor.EcoSun.Win.Vtz.uPanelGridPorucha()
+        Me.UPanelGridPrilohy = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
         Me.UPanelGridPrevadzka = New ObneDor.SelneRix.Win.Vtz.uPanelGridPrevadzka()
         Me.UPanelGridOsoba = New ObneDor.SelneRix.Win.Vtz.uPanelGridOsoba()
         Me.UPanelGridCislo = New ObneDor.SelneRix.Win.Vtz.uPanelGridCislo()
@@ -769,10 +769,10 @@ Partial Class GridOrganizaciaVtz
     Friend WithEvents LayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents UPanelGridZariadenie As uPanelGridZariadenie
     Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents UPanelGridObjekt As ObneDor.SelneRix.Win.Vtz.uPanelGridObjekt
+    Friend WithEvents UPanelGridObjekt As ObneDor.EcoSun.Win.Vtz.uPanelGridObjekt
     Friend WithEvents LayoutControlGroup2 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents UPanelGridPrehliadky As ObneDor.SelneRix.Win.Vtz.uPanelGridPrehliadky
+    Friend WithEvents UPanelGridPrehliadky As ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadky
     Friend WithEvents LayoutControlItem9 As ObneDor.Fw.Win.bLayoutControlItem
 End Class
 End Namespace

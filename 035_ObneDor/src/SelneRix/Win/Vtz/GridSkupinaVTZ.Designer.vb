@@ -25,8 +25,8 @@ Partial Class GridSkupinaVTZ
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.BXtraTabControl1 = New ObneDor.Fw.Win.bXtraTabControl()
         Me.XtraTabPage1 = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.UPanelGridCisDefPrehliadky1 = New ObneDor.SelneRix.Win.Vtz.uPanelGridCisDefPrehliadky()
-        Me.UPanelGridSkupinaVTZ = New ObneDor.SelneRix.Win.Vtz.uPanelGridSkupinaVTZ()
+        Me.UPanelGridCisDefPrehliadky1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridCisDefPrehliadky()
+        Me.UPanelGridSkupinaVTZ = New ObneDor.EcoSun.Win.Vtz.uPanelGridSkupinaVTZ()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()
@@ -149,11 +149,11 @@ Partial Class GridSkupinaVTZ
     End Sub
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridSkupinaVTZ As ObneDor.SelneRix.Win.Vtz.uPanelGridSkupinaVTZ
+    Friend WithEvents UPanelGridSkupinaVTZ As ObneDor.EcoSun.Win.Vtz.uPanelGridSkupinaVTZ
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BXtraTabControl1 As ObneDor.Fw.Win.bXtraTabControl
     Friend WithEvents XtraTabPage1 As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents UPanelGridCisDefPrehliadky1 As ObneDor.SelneRix.Win.Vtz.uPanelGridCisDefPrehliadky
+    Friend WithEvents UPanelGridCisDefPrehliadky1 As ObneDor.EcoSun.Win.Vtz.uPanelGridCisDefPrehliadky
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
 End Class
 End Namespace

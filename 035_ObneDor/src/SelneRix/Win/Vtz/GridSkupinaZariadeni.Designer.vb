@@ -29,8 +29,8 @@ Partial Class GridSkupinaZariadeni
         Me.LayoutControlGroup2 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.SplitterItem1 = New ObneDor.Fw.Win.bSplitterItem()
-        Me.UPanelGridHromadneZariadenia1 = New ObneDor.SelneRix.Win.Vtz.uPanelGridHromadneZariadenia()
-        Me.UPanelGridHromadnePrehliadky1 = New ObneDor.SelneRix.Win.Vtz.uPanelGridHromadnePrehliadky()
+        Me.UPanelGridHromadneZariadenia1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridHromadneZariadenia()
+        Me.UPanelGridHromadnePrehliadky1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridHromadnePrehliadky()
         Me.LayoutControlItem3 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.BLayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -319,9 +319,9 @@ Partial Class GridSkupinaZariadeni
     Friend WithEvents LayoutControlGroup2 As Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlGroup1 As Fw.Win.bLayoutControlGroup
     Friend WithEvents SplitterItem1 As Fw.Win.bSplitterItem
-    Friend WithEvents UPanelGridHromadnePrehliadky1 As ObneDor.SelneRix.Win.Vtz.uPanelGridHromadnePrehliadky
+    Friend WithEvents UPanelGridHromadnePrehliadky1 As ObneDor.EcoSun.Win.Vtz.uPanelGridHromadnePrehliadky
     Friend WithEvents LayoutControlItem3 As Fw.Win.bLayoutControlItem
-    Friend WithEvents UPanelGridHromadneZariadenia1 As ObneDor.SelneRix.Win.Vtz.uPanelGridHromadneZariadenia
+    Friend WithEvents UPanelGridHromadneZariadenia1 As ObneDor.EcoSun.Win.Vtz.uPanelGridHromadneZariadenia
     Friend WithEvents BLayoutControlItem1 As Fw.Win.bLayoutControlItem
 End Class
 End Namespace

@@ -24,7 +24,7 @@ Partial Class GridVzorovyText
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridVzorovyText))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.BLayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
-        Me.UPanelGridVzorovyText1 = New ObneDor.SelneRix.Win.Vtz.uPanelGridVzorovyText()
+        Me.UPanelGridVzorovyText1 = New ObneDor.EcoSun.Win.Vtz.uPanelGridVzorovyText()
         Me.BLayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BLayoutControl1.SuspendLayout()
@@ -116,7 +116,7 @@ Partial Class GridVzorovyText
     End Sub
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents BLayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridVzorovyText1 As ObneDor.SelneRix.Win.Vtz.uPanelGridVzorovyText
+    Friend WithEvents UPanelGridVzorovyText1 As ObneDor.EcoSun.Win.Vtz.uPanelGridVzorovyText
     Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
 End Class
 End Namespace

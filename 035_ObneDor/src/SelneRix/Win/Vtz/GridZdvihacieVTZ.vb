@@ -39,7 +39,7 @@ Public Class GridZdvihacieVTZ
     End Sub
 
     Private Sub GridZdvihacieVTZ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim uow2 As New ObneDor.SelneRix.Data.UnitOfWorkSelneRix(Me.AplikaciaData)
+        Dim uow2 As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(Me.AplikaciaData)
 
         If CType(Me.AplikaciaData, AplikaciaDataSelnerix).Nastavenia.Global.SposobEvidencie = 1 Then
             ' The postfix follows the same modes as the panel name and is set before InitAsParent

@@ -37,7 +37,7 @@ Partial Class GridZdvihacieVTZV3
         Me.BXtraTabPageMaterial = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageNedostatky = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPageObrazky = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.UPanelGridZariadenieZdvihacie = New ObneDor.SelneRix.Win.Vtz.uPanelGridZariadenieZdvihacie()
+        Me.UPanelGridZariadenieZdvihacie = New ObneDor.EcoSun.Win.Vtz.uPanelGridZariadenieZdvihacie()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()
@@ -334,7 +334,7 @@ Partial Class GridZdvihacieVTZV3
     Friend WithEvents BXtraTabControl1 As ObneDor.Fw.Win.bXtraTabControl
     Friend WithEvents BXtraTabPagePrehliadky As ObneDor.Fw.Win.bXtraTabPage
     Friend WithEvents BXtraTabPagePoruchy As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents UPanelGridZariadenieZdvihacie As ObneDor.SelneRix.Win.Vtz.uPanelGridZariadenieZdvihacie
+    Friend WithEvents UPanelGridZariadenieZdvihacie As ObneDor.EcoSun.Win.Vtz.uPanelGridZariadenieZdvihacie
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BXtraTabPagePrilohy As ObneDor.Fw.Win.bXtraTabPage

@@ -1,0 +1,447 @@
+'' The same resources for the files of Namespace EcoSun.Win.Vtz: inside ObneDor.EcoSun.Win.Vtz the name My is found
+'' first as ObneDor.EcoSun.Win.My (014's My), so the images these files read stand in ObneDor.EcoSun.Win.Vtz.My.Resources
+'' (as 012 does for EcoSun.Win.Pu), read through the part's one ResourceManager (My/Resources/Resources.Designer.vb).
+Option Strict On
+Option Explicit On
+
+Namespace EcoSun.Win.Vtz.My.Resources
+
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+     Global.Microsoft.VisualBasic.HideModuleNameAttribute()>
+    Friend Module Resources
+
+        Private ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                Return Global.ObneDor.My.Resources.ResourceManager
+            End Get
+        End Property
+
+        Private ReadOnly Property resourceCulture() As Global.System.Globalization.CultureInfo
+            Get
+                Return Global.ObneDor.My.Resources.Culture
+            End Get
+        End Property
+
+        Friend ReadOnly Property Action_Close() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Action_Close", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Attachment() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Attachment", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property BO_Contract() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BO_Contract", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property BO_MoveTo_Product() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BO_MoveTo_Product", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property BO_Note() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BO_Note", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property BO_Organization() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BO_Organization", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property BO_Product() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BO_Product", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property BO_Product_Group() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BO_Product_Group", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property BO_servis() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BO_servis", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property BezpecPrislus() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BezpecPrislus", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Execute() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Execute", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property HromadneRS() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("HromadneRS", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Meeting() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Meeting", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Members() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Members", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property MenuBar_Refresh() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MenuBar_Refresh", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Meranie() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Meranie", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property None_clip() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("None_clip", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Paper_Clip() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Paper_Clip", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property PolozkyRozvadzaca() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("PolozkyRozvadzaca", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Poruchy() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Poruchy", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Query() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Query", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Schedule() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Schedule", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Task_Mark_Completed() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Task_Mark_Completed", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property TechnickeParametre() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("TechnickeParametre", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_Draha1() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_Draha1", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_Elektricke1() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_Elektricke1", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_Hydranty1() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_Hydranty1", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_Hydranty_Cervene() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_Hydranty_Cervene", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_Nezaradene1() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_Nezaradene1", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_PHP1() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_PHP1", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_PHP_Cervene() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_PHP_Cervene", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_Plynove1() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_Plynove1", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_PolozkyZariadenia() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_PolozkyZariadenia", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_Tlakove1() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_Tlakove1", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_Uzavery1() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_Uzavery1", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_Uzavery_Cervene() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_Uzavery_Cervene", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_Zdvihacie1() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_Zdvihacie1", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VykazPrace() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VykazPrace", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VzoroveTextyRS() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VzoroveTextyRS", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property book() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("book", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property book_execute() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("book_execute", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property book_gear() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("book_gear", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property book_info() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("book_info", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property book_update() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("book_update", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property book_user() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("book_user", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property calendar_execute() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("calendar_execute", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property contract() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("contract", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property contract_unlock() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("contract_unlock", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property dbTableImport() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("dbTableImport", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property graph_sales_employee() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("graph_sales_employee", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property home() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("home", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property list() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("list", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property money() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("money", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property options() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("options", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property picture() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("picture", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property snap() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("snap", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property temperatureSmall() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("temperatureSmall", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property tool_ruler2() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("tool_ruler2", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property warning() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("warning", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property zmeskane() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("zmeskane", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+    End Module
+
+End Namespace
