@@ -393,6 +393,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             foreach (var fc in FormatConditions) if (fc.Enabled && (fc.ApplyToRow || fc.Column == c || fc.Column == null || fc.Column.FieldName == c.FieldName) && fc.Condition != FormatConditionEnum.Expression && fc.CheckValue(GetRowCellValue(e.RowIndex, fc.Column ?? c))) app.Combine(fc.Appearance);
             RowStyle?.Invoke(this, new RowStyleEventArgs(e.RowIndex, app, GridRowCellState.Default));
             RowCellStyle?.Invoke(this, new RowCellStyleEventArgs(e.RowIndex, c, GridRowCellState.Default, app));
+            if (app.TextOptions.HAlignment == HorzAlignment.Default) app.TextOptions.HAlignment = DefaultCellAlignment(e.RowIndex, c);
             if (app.Options.UseBackColor && !app.BackColor.IsEmpty) e.CellStyle.BackColor = app.BackColor;
             if (app.Options.UseForeColor && !app.ForeColor.IsEmpty) e.CellStyle.ForeColor = app.ForeColor;
             if (app.Options.UseFont) e.CellStyle.Font = app.Font;

@@ -1,6 +1,6 @@
-'' 035's own My.Resources (RootNamespace ObneDor): the images the files of Namespace SelneRix.Win.Vtz read (tab pages,
-'' bar items, menu entries). No image came with the first commit: Resources.resx holds no entries, so each property gives
-'' Nothing, as 014's image resources do (read through the ResourceManager, so images put into Resources.resx are found).
+'' 035's own My.Resources (RootNamespace ObneDor): the images the part's files read (tab pages, bar items, menu entries;
+'' the files of Namespace SelneRix.Win.Vtz and the designers' Global.ObneDor.My.Resources find them here).
+'' No image came with the first commit: Resources.resx holds no entries, so each property gives Nothing, as 014's image resources do (read through the ResourceManager, so images put into Resources.resx are found).
 Option Strict On
 Option Explicit On
 
@@ -325,6 +325,160 @@ Namespace My.Resources
         Friend ReadOnly Property zmeskane() As Global.System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("zmeskane", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Action_Close() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Action_Close", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property BO_MoveTo_Product() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BO_MoveTo_Product", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property BO_Organization() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BO_Organization", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property BO_servis() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BO_servis", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property HromadneRS() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("HromadneRS", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property MenuBar_Refresh() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MenuBar_Refresh", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Query() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Query", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_Hydranty_Cervene() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_Hydranty_Cervene", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_PHP_Cervene() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_PHP_Cervene", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VTZ_Uzavery_Cervene() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VTZ_Uzavery_Cervene", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VzoroveTextyRS() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("VzoroveTextyRS", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property book() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("book", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property book_gear() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("book_gear", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property book_info() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("book_info", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property book_update() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("book_update", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property book_user() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("book_user", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property dbTableImport() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("dbTableImport", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property graph_sales_employee() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("graph_sales_employee", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property list() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("list", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property money() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("money", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property snap() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("snap", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property temperatureSmall() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("temperatureSmall", resourceCulture)
                 Return CType(obj, Global.System.Drawing.Bitmap)
             End Get
         End Property

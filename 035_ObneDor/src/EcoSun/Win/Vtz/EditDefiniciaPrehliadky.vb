@@ -60,7 +60,7 @@ Public Class EditDefiniciaPrehliadky
         ' .. PREHLIADKA ..   . LOOKUPY .
         ' *************************************
 
-        If DataSpolFun.MaHodnotu(TypZariadenia) AndAlso TypZariadenia = EnumDruhVTZ.drVtzElektrZariadenie Then
+        If DataSpolFun.MaHodnotu(TypZariadenia) AndAlso TypZariadenia = EnumDruhVTZ.Elektrické Then
 
             ' lookup na prehliadku sa musi obmedzit na prehliadkv EZ
             Me.BindXpoLookup(Me.BLookUpEditXnoPrehliadka1, "Popis" _
@@ -112,37 +112,37 @@ Public Class EditDefiniciaPrehliadky
     Private Sub NastavLookupyPodlaZariadenia()
         If ParentObject IsNot Nothing Then
             If ParentObject.GetType() Is GetType(tVtzZariadenieTlakove) Then
-                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.drVtzTlakove)
+                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.Tlakové)
 
 
             ElseIf ParentObject.GetType() Is GetType(tVtzZariadenieDraha) Then
-                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.drVtzDrahe)
+                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.Dráha)
 
             ElseIf ParentObject.GetType() Is GetType(tVtzZariadenieZdvihacie) Then
-                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.drVtzZdvihacie)
+                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.Zdvíhacie)
 
             ElseIf ParentObject.GetType() Is GetType(tVtzPoziarnyUzaver) Then
-                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.drVtzPoziarneUzavery)
+                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.Uzavery)
 
 
             ElseIf ParentObject.GetType() Is GetType(tVtzZariadenieElektricke) Then
                 ' Electrical devices are also filtered by electrical device type, unlike the other
                 ' device kinds.
                 CType(BLookUpEditXnoPrehliadka1.Properties.DataSource, XPCollectionSun).Criteria _
-                   = CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.drVtzElektrZariadenie, TypElektrickehoZariadenia)
+                   = CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektrické, TypElektrickehoZariadenia)
 
 
             ElseIf ParentObject.GetType() Is GetType(tVtzZariadenieHydrant) Then
-                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.drVtzHydrantySuchovody)
+                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.Hydrant)
 
             ElseIf ParentObject.GetType() Is GetType(tVtzZariadenieNezaradene) Then
-                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.drVtzNezaradene)
+                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.Nezaradené)
 
             ElseIf ParentObject.GetType() Is GetType(tVtzZariadeniePHP) Then
-                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.drVtzPHP)
+                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.PHP)
 
             ElseIf ParentObject.GetType() Is GetType(tVtzZariadeniePlynove) Then
-                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.drVtzPlynove)
+                NastavFilterPodlaZariadenia(BLookUpEditXnoPrehliadka1, True, EnumDruhVTZ.Plynové)
             End If
         End If
     End Sub
@@ -192,7 +192,7 @@ Public Class EditDefiniciaPrehliadky
     End Sub
 
     Private Sub SetTEZ()
-        If TypZariadenia = EnumDruhVTZ.drVtzElektrZariadenie Then
+        If TypZariadenia = EnumDruhVTZ.Elektrické Then
             Dim TypZariadeniaZoParent As EnumTypCiselnika = CType(ParentObject, tVtzZariadenieElektricke).TypZariadeniaElektricke
 
             ' For device types whose data depend on location, the location and environment fields
@@ -232,7 +232,7 @@ Public Class EditDefiniciaPrehliadky
         Dim interPrehliadka As Integer
         Dim interProstredie As Integer
         Dim interUmiestnenie As Integer
-        If TypZariadenia = EnumDruhVTZ.drVtzElektrZariadenie Then
+        If TypZariadenia = EnumDruhVTZ.Elektrické Then
             TypZariadeniaZoParent = CType(ParentObject, tVtzZariadenieElektricke).TypZariadeniaElektricke
             If EditZariadenieVtz.UdajePodlaUmiestnenia(TypZariadeniaZoParent) Then
                 ' ak je casopis s umiestnenim NIE JE NULL

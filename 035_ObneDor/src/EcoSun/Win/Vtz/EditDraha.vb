@@ -41,8 +41,8 @@ Partial Public Class EditDraha : Inherits EditZariadenieBase
     Private Sub InitProperties()
         ' The kind is written to the record before any lookup is bound, so a new record is a
         ' runway device from the start.
-        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Draha
-        oPomocnyObjekt = EnumDruhVTZ.Draha
+        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Dráha
+        oPomocnyObjekt = EnumDruhVTZ.Dráha
 
         BTextEditEvidCislo.Init(EditUnitOfWork, GetType(tVtzZariadenieDraha), tVtzZariadenieDraha.Fields.EvidencneCislo.PropertyName)
         BindXpoTextEdit(BTextEditEvidCislo, tVtzZariadenieDraha.Fields.EvidencneCislo.PropertyName)
@@ -66,7 +66,7 @@ Partial Public Class EditDraha : Inherits EditZariadenieBase
         ' here. The trailing "!" binds the editor to the referenced object rather than its key.
         BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName,
                       New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz),
-                                          CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Draha)),
+                                          CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Dráha)),
                       tVtzZariadenieDraha.Fields.Skupina.PropertyName & "!", {tSkupinaVtz.Fields.SkupinaKod.PropertyName,
                       tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
         BindXpoLookup(BLookUpEditXnoUmiestnenie, tUmiestnenie.Fields.Popis.PropertyName,
@@ -75,7 +75,7 @@ Partial Public Class EditDraha : Inherits EditZariadenieBase
         ' Same filter as the group lookup: only measurement kinds defined for runways are offered.
         BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName,
                       New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania),
-                                          CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Draha)),
+                                          CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Dráha)),
                       tVtzZariadenieDraha.Fields.DruhMerania.PropertyName & "!", {tDruhMerania.Fields.Nazov.PropertyName})
 
         BindXpoLookup(BLookUpEditXnoDruhZariadenia, tDruhZariadeniaDraha.Fields.Popis.PropertyName,

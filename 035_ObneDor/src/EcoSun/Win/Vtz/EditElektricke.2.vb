@@ -28,7 +28,7 @@ Partial Class EditElektricke
 
                 ' The filter compares against the enum member name (eTZ.ToString), so
                 ' TypZariadeniaElektricke must hold that text.
-                Dim collSkupinaVtz = New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektricke, eTZ.ToString))
+                Dim collSkupinaVtz = New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektrické, eTZ.ToString))
                 BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, collSkupinaVtz, (CType(tVtzZariadenieElektricke.Fields.Skupina, OperandProperty)).PropertyName + "!", tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName)
 
                 ' A default group is preselected only for location-based kinds. ElektrickyRozvod70
@@ -37,9 +37,9 @@ Partial Class EditElektricke
                     If eTZ <> EnumTypCiselnika.ElektrickyRozvod70 Then
                         If eTZ = EnumTypCiselnika.ElektrickyRozvod Then
                             ' pre všeobecné elektrické zariadenia má byť automaticky vybrané: Všeobecné elektrické zariadenie (s identifikátorom EI)
-                            BLookUpEditXnoSkupinaDruh.EditValue = EditUnitOfWork.FindObject(Of tSkupinaVtz)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaKod = ?", EnumDruhVTZ.Elektricke, eTZ.ToString, "EI"))
+                            BLookUpEditXnoSkupinaDruh.EditValue = EditUnitOfWork.FindObject(Of tSkupinaVtz)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaKod = ?", EnumDruhVTZ.Elektrické, eTZ.ToString, "EI"))
                         Else
-                            BLookUpEditXnoSkupinaDruh.EditValue = EditUnitOfWork.FindObject(Of tSkupinaVtz)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaKod = ?", EnumDruhVTZ.Elektricke, eTZ.ToString, "CYREZA/A"))
+                            BLookUpEditXnoSkupinaDruh.EditValue = EditUnitOfWork.FindObject(Of tSkupinaVtz)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaKod = ?", EnumDruhVTZ.Elektrické, eTZ.ToString, "CYREZA/A"))
                         End If
                     End If
                 End If
@@ -49,7 +49,7 @@ Partial Class EditElektricke
                 CType(Me.BLookUpEditXnoDruhMerania.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit).Columns.Clear()
 
                 ' zoznam (OVE/OFV) - trieda tDruhMerania, filter podla typu EnumTypCiselnika, 
-                Dim collDM = New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektricke, eTZ.ToString))
+                Dim collDM = New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektrické, eTZ.ToString))
                 BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, collDM, (CType(tVtzZariadenieElektricke.Fields.DruhMerania, OperandProperty)).PropertyName + "!", tDruhMerania.Fields.Nazov.PropertyName)
 
             End If
@@ -378,7 +378,7 @@ Partial Class EditElektricke
                     End If
                     ' Catalogue rows must match the kind, the electrical type name and this exact
                     ' group Oid.
-                    collCisDefinacciePrehliadky = New XPCollectionSun(EditObject.Session, GetType(tCisDefiniciePrehliadky), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.Oid = ?", EnumDruhVTZ.Elektricke, enumTEZ.ToString, skupinaVtz.Oid))
+                    collCisDefinacciePrehliadky = New XPCollectionSun(EditObject.Session, GetType(tCisDefiniciePrehliadky), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.Oid = ?", EnumDruhVTZ.Elektrické, enumTEZ.ToString, skupinaVtz.Oid))
                     If collCisDefinacciePrehliadky.Count > 0 Then
 
                         ' Location-based kinds add one definition derived from the location: group
@@ -387,9 +387,9 @@ Partial Class EditElektricke
                         If EditZariadenieVtz.UdajePodlaUmiestnenia(BEnumGridLookUpEditTypElektrickehoZariadenia.EditValue) Then
                             VypocetDefiniciiPrehliadok(collCisDefinacciePrehliadky, False)
                             If enumTEZ = EnumTypCiselnika.ElektrickyRozvod Then
-                                VypocetDefiniciiPrehliadokElektrickyRozvod(EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.Elektricke, enumTEZ.ToString, "EI")))
+                                VypocetDefiniciiPrehliadokElektrickyRozvod(EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.Elektrické, enumTEZ.ToString, "EI")))
                             Else
-                                VypocetDefiniciiPrehliadokElektrickyRozvod(EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.Elektricke, enumTEZ.ToString, "CYREZA/A")))
+                                VypocetDefiniciiPrehliadokElektrickyRozvod(EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.Elektrické, enumTEZ.ToString, "CYREZA/A")))
                             End If
                         Else
                             VypocetDefiniciiPrehliadok(collCisDefinacciePrehliadky, True)

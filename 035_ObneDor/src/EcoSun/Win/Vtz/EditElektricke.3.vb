@@ -43,7 +43,7 @@ Partial Public Class EditElektricke
                         colVykonneTypovePrehliadok = New XPCollectionSun(EditObject.Session, GetType(tCisDefiniciePrehliadky),
                                                                            DevExpress.Data.Filtering.CriteriaOperator.Parse(
                                                                             "DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.Oid = ?",
-                                                                            EnumDruhVTZ.Elektricke, Skupina.ToString, SkupinaVtz.Oid))
+                                                                            EnumDruhVTZ.Elektrické, Skupina.ToString, SkupinaVtz.Oid))
 
                         If colVykonneTypovePrehliadok.Count > 0 Then
                             'Stačí kontrola podľa skupiny
@@ -65,10 +65,10 @@ Partial Public Class EditElektricke
                                         'Stačí kontrola podľa skupiny (19.6.2023), ukladať s prázdnym umiestnením(18.07.2023)
                                         If Skupina = EnumTypCiselnika.RozvodneZariadenie Then
                                             'Zmena 18.07.2023 - Elektrický rozvod: Vliv druhu objektu, prostředí ani umístění na počtu revizí nemá, doporučujeme ukládat s prázdným umístěním.
-                                            Me.VypocetDefiniciiPrehliadokElektrickyRozvod(Me.EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.Elektricke, Skupina.ToString, "EI")))
+                                            Me.VypocetDefiniciiPrehliadokElektrickyRozvod(Me.EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.Elektrické, Skupina.ToString, "EI")))
 
                                         Else
-                                            Me.VypocetDefiniciiPrehliadokElektrickyRozvod(Me.EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.Elektricke, Skupina.ToString, "CYREZA/A")))
+                                            Me.VypocetDefiniciiPrehliadokElektrickyRozvod(Me.EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.Elektrické, Skupina.ToString, "CYREZA/A")))
                                         End If
                                     End If
                                 End If

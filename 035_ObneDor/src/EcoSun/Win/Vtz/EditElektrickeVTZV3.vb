@@ -61,8 +61,8 @@ Public Class EditElektrickeVTZV3
 
         ' The kind is set to electrical on every open, and all the code-list filters in this form
         ' match on DruhVtz = Elektricke.
-        CType(Me.EditObject, tZariadenie).DruhVtz = EnumDruhVtz.Elektricke
-        Me.oPomocnyObjekt = EnumDruhVtz.Elektricke
+        CType(Me.EditObject, tZariadenie).DruhVtz = EnumDruhVtz.Elektrické
+        Me.oPomocnyObjekt = EnumDruhVtz.Elektrické
 
         InicializujNahladObrazkaZariadenia()
 
@@ -316,13 +316,13 @@ Public Class EditElektrickeVTZV3
         ' The type is compared by its enum name, so the stored TypZariadeniaElektricke values must
         ' equal the EnumTypCiselnika member names. Renaming a member breaks this filter and the
         ' matching ones in SetTEZ, TlacidloDefiniciaPrehliadok and BeforeSave.
-        Dim XpcDruhMerania As New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVtz.Elektricke, eTEZ.ToString))
+        Dim XpcDruhMerania As New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVtz.Elektrické, eTEZ.ToString))
         Me.BindXpoLookup(panel.BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, XpcDruhMerania, tVtzZariadenieElektricke.Fields.DruhMerania.PropertyName & "!", New String() {tDruhMerania.Fields.Nazov.PropertyName})
 
 
         panel.BLookUpEditXnoTechnickeParametre.DataBindings.Clear()
         panel.BLookUpEditXnoTechnickeParametre.Properties.Columns.Clear()
-        Dim XpcTechParam As New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVtz.Elektricke, eTEZ.ToString))
+        Dim XpcTechParam As New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVtz.Elektrické, eTEZ.ToString))
         Me.BindXpoLookup(panel.BLookUpEditXnoTechnickeParametre, "Nazov", XpcTechParam, "DruhTechnickehoParametra!", New String() {"Nazov"})
     End Sub
 
@@ -337,7 +337,7 @@ Public Class EditElektrickeVTZV3
                 SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh.DataBindings.Clear()
                 SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh.Properties.Columns.Clear()
 
-                Dim lXpc As New XPCollectionSun(Me.EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVtz.Elektricke, eTez.ToString))
+                Dim lXpc As New XPCollectionSun(Me.EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVtz.Elektrické, eTez.ToString))
                 Me.BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, lXpc,
                                 tVtzZariadenieElektricke.Fields.Skupina.PropertyName & "!", New String() {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
 
@@ -348,9 +348,9 @@ Public Class EditElektrickeVTZV3
                         ' "EI" is used for a switchboard and "CYREZA/A" otherwise. Definition
                         ' generation looks up the same codes, so the two places must stay in step.
                         ' If no such group exists, the lookup gets Nothing.
-                        SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh.EditValue = CType(Me.EditUnitOfWork, Session).FindObject(Of tSkupinaVtz)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaKod = ?", EnumDruhVtz.Elektricke, eTez.ToString, "EI"))
+                        SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh.EditValue = CType(Me.EditUnitOfWork, Session).FindObject(Of tSkupinaVtz)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaKod = ?", EnumDruhVtz.Elektrické, eTez.ToString, "EI"))
                     Else
-                        SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh.EditValue = CType(Me.EditUnitOfWork, Session).FindObject(Of tSkupinaVtz)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaKod = ?", EnumDruhVtz.Elektricke, eTez.ToString, "CYREZA/A"))
+                        SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh.EditValue = CType(Me.EditUnitOfWork, Session).FindObject(Of tSkupinaVtz)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaKod = ?", EnumDruhVtz.Elektrické, eTez.ToString, "CYREZA/A"))
                     End If
 
                     ' The switchboard items tab is shown only for types whose data follow the
@@ -681,7 +681,7 @@ Public Class EditElektrickeVTZV3
                     ' The code list is matched on kind, type name and the Oid of the device's
                     ' group. An empty match is reported below.
                     XpcDefiniciaPrehliadok = New XPCollectionSun(CType(Me.EditObject, DevExpress.Xpo.PersistentBase).Session, GetType(tCisDefiniciePrehliadky),
-                                                                 CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.Oid = ?", EnumDruhVtz.Elektricke, eTEZ.ToString, oSkupinaVtz.Oid))
+                                                                 CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.Oid = ?", EnumDruhVtz.Elektrické, eTEZ.ToString, oSkupinaVtz.Oid))
                 End If
                 If XpcDefiniciaPrehliadok.Count > 0 Then
                     If EditZariadenieVtz.UdajePodlaUmiestnenia(Me.SubFormZariadenieVTZ1.BImageComboBoxEditDruhElektrickehoZariadenia.EditValue) Then
@@ -689,9 +689,9 @@ Public Class EditElektrickeVTZV3
 
                         'pre rozvodna skrine a jej prepojeny skrine a suvisiace prislusenstva pri generovani prehliadky suvisiacich vybram hodnoty dane v tabulke prehliadok pre cyreza/a tu osetrujem rozvody, pri ostatnych je tu staticka hodnoda 1 / 4 tak preto to takto riesim
                         If eTEZ = EnumTypCiselnika.ElektrickyRozvadzac Then
-                            VypocetDefiniciiPrehliadokElektrickyRozvod(CType(Me.EditUnitOfWork, Session).FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVtz.Elektricke, eTEZ.ToString, "EI")))
+                            VypocetDefiniciiPrehliadokElektrickyRozvod(CType(Me.EditUnitOfWork, Session).FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVtz.Elektrické, eTEZ.ToString, "EI")))
                         Else
-                            VypocetDefiniciiPrehliadokElektrickyRozvod(CType(Me.EditUnitOfWork, Session).FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVtz.Elektricke, eTEZ.ToString, "CYREZA/A")))
+                            VypocetDefiniciiPrehliadokElektrickyRozvod(CType(Me.EditUnitOfWork, Session).FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVtz.Elektrické, eTEZ.ToString, "CYREZA/A")))
                         End If
                     Else
                         VypocetDefiniciiPrehliadok(XpcDefiniciaPrehliadok, True)
@@ -748,7 +748,7 @@ Public Class EditElektrickeVTZV3
                     If oSkupinaVtz IsNot Nothing Then
                         Dim XpcDefiniciaPrehliadok As XPCollectionSun
                         XpcDefiniciaPrehliadok = New XPCollectionSun(CType(Me.EditObject, DevExpress.Xpo.PersistentBase).Session, GetType(tCisDefiniciePrehliadky),
-                                                                     CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.Oid = ?", EnumDruhVtz.Elektricke, eTez.ToString, oSkupinaVtz.Oid))
+                                                                     CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.Oid = ?", EnumDruhVtz.Elektrické, eTez.ToString, oSkupinaVtz.Oid))
                         If XpcDefiniciaPrehliadok.Count > 0 Then
                             If EditZariadenieVtz.UdajePodlaUmiestnenia(SubFormZariadenieVTZ1.BImageComboBoxEditDruhElektrickehoZariadenia.EditValue) Then
                                 VypocetDefiniciiPrehliadok(XpcDefiniciaPrehliadok, False)
@@ -763,9 +763,9 @@ Public Class EditElektrickeVTZV3
                                     ' here. From the button they can.
                                     If (Not oDruhObjektu Is Nothing) And (Not oVplyvProstredia Is Nothing) Then
                                         If eTez = EnumTypCiselnika.ElektrickyRozvadzac Then
-                                            VypocetDefiniciiPrehliadokElektrickyRozvod(CType(Me.EditUnitOfWork, Session).FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVtz.Elektricke, eTez.ToString, "EI")))
+                                            VypocetDefiniciiPrehliadokElektrickyRozvod(CType(Me.EditUnitOfWork, Session).FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVtz.Elektrické, eTez.ToString, "EI")))
                                         Else
-                                            VypocetDefiniciiPrehliadokElektrickyRozvod(CType(Me.EditUnitOfWork, Session).FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVtz.Elektricke, eTez.ToString, "CYREZA/A")))
+                                            VypocetDefiniciiPrehliadokElektrickyRozvod(CType(Me.EditUnitOfWork, Session).FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVtz.Elektrické, eTez.ToString, "CYREZA/A")))
                                         End If
                                     End If
                                 End If

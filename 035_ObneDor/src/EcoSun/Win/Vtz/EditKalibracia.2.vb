@@ -16,8 +16,8 @@ Partial Public Class EditKalibracia
 
         ' The device kind is fixed to calibration on every init, whatever kind the object had
         ' before.
-        DirectCast(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Kalibracia
-        oPomocnyObjekt = EnumDruhVTZ.Kalibracia
+        DirectCast(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Kalibrácia
+        oPomocnyObjekt = EnumDruhVTZ.Kalibrácia
 
         BTextEditEvidencneCislo.Init(EditUnitOfWork, GetType(tVtzZariadenieKalibracia), tVtzZariadenieKalibracia.Fields.EvidencneCislo.PropertyName)
 
@@ -50,7 +50,7 @@ Partial Public Class EditKalibracia
         BindXpoLookup(BLookUpEditXnoUmiestnenie, tUmiestnenie.Fields.Popis.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tUmiestnenie)), "UmiestnenieObjekt!", {tUmiestnenie.Fields.Popis.PropertyName, "Kancelaria"})
         ' Only measurement kinds for calibration are offered. The VTZ group lookup below is
         ' limited the same way.
-        BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Kalibracia)), tVtzZariadenieKalibracia.Fields.DruhMerania.PropertyName & "!", {tDruhMerania.Fields.Nazov.PropertyName})
+        BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Kalibrácia)), tVtzZariadenieKalibracia.Fields.DruhMerania.PropertyName & "!", {tDruhMerania.Fields.Nazov.PropertyName})
 
         BindXpoLookup(BLookUpEditXnoKategoriaZariadenia, "Nazov", New XPCollectionSun(EditUnitOfWork, GetType(tKategoriaZariadenia)), "Kategoria!", {"Cislo", "Nazov"})
         ' Only persons of the organization named as its own in the global settings can be
@@ -76,7 +76,7 @@ Partial Public Class EditKalibracia
         'Hlavicka VTZ 
         'Kvoli hodnote sa robi rozlicovanie. Ak sa zadala NORTEVIK, tak vybera sa aj z nazvu, 
         'inak to ide len z hodnoty. Inak tam dochadza k duplicite. 
-        Dim FilterSkupinaVTZ As New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Kalibracia))
+        Dim FilterSkupinaVTZ As New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Kalibrácia))
         If AplikaciaData.SpolocneAppData.Nortevik Then
             BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, FilterSkupinaVTZ, "Skupina!", {tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
         Else

@@ -154,8 +154,8 @@ Partial Public Class EditPolozkaZariadenia
             If TypeOf ParentObject Is tVtzZariadenieElektricke Then
                 Dim lTyp As EnumTypCiselnika = CType(ParentObject, tVtzZariadenieElektricke).TypZariadeniaElektricke
                 If DataSpolFun.MaHodnotu(lTyp) Then
-                    Dim lCollectionDruhMerania As New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektricke, lTyp.ToString))
-                    Dim lCollectionDruhTP As New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektricke, lTyp.ToString))
+                    Dim lCollectionDruhMerania As New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektrické, lTyp.ToString))
+                    Dim lCollectionDruhTP As New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektrické, lTyp.ToString))
                     BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, lCollectionDruhMerania, $"{tZariadenie.Fields.DruhMerania.PropertyName}!", tDruhMerania.Fields.Nazov.PropertyName)
                     BindXpoLookup(BLookUpEditXnoTechnickeParametre, "Nazov", lCollectionDruhTP, "DruhTechnickehoParametra!", "Nazov")
                 Else
@@ -285,7 +285,7 @@ Partial Public Class EditPolozkaZariadenia
             LayoutControlItemDruhPU.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
         End If
 
-        If Not ParentObject Is Nothing AndAlso CType(ParentObject, tZariadenie).DruhVtz = EnumDruhVTZ.Hydranty Then
+        If Not ParentObject Is Nothing AndAlso CType(ParentObject, tZariadenie).DruhVtz = EnumDruhVTZ.Hydrant Then
             LayoutControlItemDruhNHS.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
         Else
             LayoutControlItemDruhNHS.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
@@ -330,7 +330,7 @@ Partial Public Class EditPolozkaZariadenia
         ' Catalogue rows are copied only when a parameter kind is chosen and the item has no
         ' technical parameters yet, so saving again does not add them a second time.
         If Not lDruhTechnickeho Is Nothing AndAlso EditObjectPolozkaZariadenia.TechnickeParametre.Count = 0 Then
-            If lDruhMerania = EnumDruhVTZ.Elektricke Then
+            If lDruhMerania = EnumDruhVTZ.Elektrické Then
                 ' When the device kind is Elektricke, the parent is assumed to be a
                 ' tVtzZariadenieElektricke. Any other parent makes this cast throw.
                 lCollectionReadOnlyCis = New XPCollectionSun(Of tCisTechnickyParameter)(EditUnitOfWork, CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND DruhTechnickehoParametra = ?", lDruhMerania, CType(ParentObject, tVtzZariadenieElektricke).TypZariadeniaElektricke, EditObjectPolozkaZariadenia.DruhTechnickehoParametra))
@@ -346,7 +346,7 @@ Partial Public Class EditPolozkaZariadenia
             For Each lCis As tCisTechnickyParameter In lCollectionReadOnlyCis
                 lTechnickyParameter = New tTechnickyParameter(EditUnitOfWork)
                 lPoradie += 1
-                lTechnickyParameter.PoradieRiadku = lPoradie
+                lTechnickyParameter.iPoradieRiadku = lPoradie
                 lTechnickyParameter.Nazov = lCis.Nazov
                 lTechnickyParameter.Hodnota = lCis.Hodnota
                 lTechnickyParameter.MernaJednotka = lCis.MernaJednotka

@@ -16,8 +16,8 @@ Namespace EcoSun.Win.Vtz
         Private Sub InitProperties()
             ' The kind is set before binding, so the group and measurement lookups below, filtered
             ' to this kind, match the record.
-            CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.PoziarnaNadrz
-            oPomocnyObjekt = EnumDruhVTZ.PoziarnaNadrz
+            CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Nadrz
+            oPomocnyObjekt = EnumDruhVTZ.Nadrz
             InicializujNahladObrazkaZariadenia()
             BTextEditEvidCislo.Init(EditUnitOfWork, GetType(tVtzPoziarnaNadrz), tZariadenie.Fields.EvidencneCislo.PropertyName)
             BindXpoTextEdit(BTextEditEvidCislo, tZariadenie.Fields.EvidencneCislo.PropertyName)
@@ -31,8 +31,8 @@ Namespace EcoSun.Win.Vtz
             BindXpoGridLookup(BGridLookUpEditXnoPrevadzka, tPrevadzka.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tPrevadzka)), tZariadenie.Fields.Prevadzka.PropertyName & "!", {tPrevadzka.Fields.Nazov.PropertyName}, 0)
             BindXpoTextEdit(BTextEditNazov, tZariadenie.Fields.Nazov.PropertyName)
             BindXpoLookup(BLookUpEditXnoUmiestnenie, tUmiestnenie.Fields.Popis.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tUmiestnenie)), "UmiestnenieObjekt!", {tUmiestnenie.Fields.Popis.PropertyName})
-            BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.PoziarnaNadrz)), tZariadenie.Fields.Skupina.PropertyName & "!", {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
-            BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.PoziarnaNadrz)), tZariadenie.Fields.DruhMerania.PropertyName & "!", {tDruhMerania.Fields.Nazov.PropertyName})
+            BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Nadrz)), tZariadenie.Fields.Skupina.PropertyName & "!", {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
+            BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Nadrz)), tZariadenie.Fields.DruhMerania.PropertyName & "!", {tDruhMerania.Fields.Nazov.PropertyName})
 
             BindXpoTextEdit(TechParamPoziadnyUzaverV31.BTextPoznamkaZariadenia, tZariadenie.Fields.PoznamkaZariadenia.PropertyName)
             BindXpoTextEdit(TechParamPoziadnyUzaverV31.BDateEditDatumZaradenia, tZariadenie.Fields.DatumZaradenia.PropertyName)
@@ -75,7 +75,7 @@ Namespace EcoSun.Win.Vtz
             If Me.EditMod = ObneDor.Fw.Win.EditMod.cNovy Then
                 ' The first group of this kind is preselected. If none exists, the group stays
                 ' empty.
-                Dim oSkupinaVtz = EditUnitOfWork.FindObject(GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.PoziarnaNadrz))
+                Dim oSkupinaVtz = EditUnitOfWork.FindObject(GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Nadrz))
                 If oSkupinaVtz IsNot Nothing Then BLookUpEditXnoSkupinaDruh.EditValue = CType(oSkupinaVtz, tSkupinaVtz)
                 If ParentObject IsNot Nothing Then
                     ' When opened under a location, the tank takes that location and its
@@ -93,7 +93,7 @@ Namespace EcoSun.Win.Vtz
                 ' Each new record gets one inspection definition for every catalogue entry of the
                 ' fire-water tank kind. When the catalogue entry has no scale, the interval is
                 ' taken in months.
-                Dim collDefinicia = New XPCollectionSun(Of tCisDefiniciePrehliadky)(EditObject.Session, CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.PoziarnaNadrz))
+                Dim collDefinicia = New XPCollectionSun(Of tCisDefiniciePrehliadky)(EditObject.Session, CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Nadrz))
                 For Each pdfCis As tCisDefiniciePrehliadky In collDefinicia
                     Dim pdf As New tDefiniciaPrehliadky(CType(EditObject.Session, UnitOfWorkEcoSun))
                     pdf.Definicia = pdfCis

@@ -38,8 +38,8 @@ Partial Public Class EditPoziarnyUzaver
 
 
         ' Runs on every open, existing records included, and before any binding.
-        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.PoziarnyUzaver
-        oPomocnyObjekt = EnumDruhVTZ.PoziarnyUzaver
+        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Uzavery
+        oPomocnyObjekt = EnumDruhVTZ.Uzavery
 
         BTextEditEvidCislo.Init(EditUnitOfWork, GetType(tVtzPoziarnyUzaver), tVtzPoziarnyUzaver.Fields.EvidencneCislo.PropertyName)
 
@@ -73,9 +73,9 @@ Partial Public Class EditPoziarnyUzaver
         BindXpoTextEdit(BTextEditNazov, tVtzPoziarnyUzaver.Fields.Nazov.PropertyName)
         BindXpoLookup(BLookUpEditXnoUmiestnenie, tUmiestnenie.Fields.Popis.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tUmiestnenie)), "UmiestnenieObjekt!", {tUmiestnenie.Fields.Popis.PropertyName})
         ' Only groups of the fire-closure kind are offered.
-        BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.PoziarnyUzaver)), tVtzPoziarnyUzaver.Fields.Skupina.PropertyName & "!", {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
+        BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Uzavery)), tVtzPoziarnyUzaver.Fields.Skupina.PropertyName & "!", {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
         ' Only measurement kinds of the fire-closure kind are offered.
-        BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.PoziarnyUzaver)), tVtzPoziarnyUzaver.Fields.DruhMerania.PropertyName & "!", {tDruhMerania.Fields.Nazov.PropertyName})
+        BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Uzavery)), tVtzPoziarnyUzaver.Fields.DruhMerania.PropertyName & "!", {tDruhMerania.Fields.Nazov.PropertyName})
         BindXpoLookup(BLookUpEditXnoDruhZariadenia, tDruhZariadeniaUzavery.Fields.Popis.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaUzavery)), tVtzPoziarnyUzaver.Fields.DruhZariadeniaUzaver.PropertyName & "!", {tDruhZariadeniaUzavery.Fields.Popis.PropertyName})
         BindXpoLookup(BLookUpEditXnoZodpovedny, tUzivatel.Fields.LoginMeno.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tUzivatel)), tVtzPoziarnyUzaver.Fields.Technik.PropertyName & "!", {tUzivatel.Fields.LoginMeno.PropertyName, tUzivatel.Fields.Priezvisko.PropertyName, tUzivatel.Fields.Meno.PropertyName})
         BindXpoLookup(BLookUpEditXnoPoziarnaOdolnost, tPoziarnaOdolnost.Fields.Popis.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tPoziarnaOdolnost)), tVtzPoziarnyUzaver.Fields.PoziarnaOdolnost.PropertyName & "!", {tPoziarnaOdolnost.Fields.Popis.PropertyName})
@@ -130,7 +130,7 @@ Partial Public Class EditPoziarnyUzaver
         If EditMod <> EditMod.NULS Then Exit Sub
         ' This uses the same DruhVtz filter as the group lookup, so the default is always one of
         ' the selectable items. If no group exists, the group stays empty.
-        Dim o As Object = EditUnitOfWork.FindObject(GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.PoziarnyUzaver))
+        Dim o As Object = EditUnitOfWork.FindObject(GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Uzavery))
         If o IsNot Nothing Then BLookUpEditXnoSkupinaDruh.EditValue = CType(o, tSkupinaVtz)
 
         ' When the form is opened from a location, organisation and location come from that
@@ -148,7 +148,7 @@ Partial Public Class EditPoziarnyUzaver
 
         ' The inspection schedules are copied from the catalogue entries for fire closures. An
         ' empty catalogue adds none.
-        Dim lst As XPCollectionSun(Of tCisDefiniciePrehliadky) = New XPCollectionSun(Of tCisDefiniciePrehliadky)(EditObject.Session, CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.PoziarnyUzaver))
+        Dim lst As XPCollectionSun(Of tCisDefiniciePrehliadky) = New XPCollectionSun(Of tCisDefiniciePrehliadky)(EditObject.Session, CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Uzavery))
         Dim obj As tDefiniciaPrehliadky
 
         For Each zo As tCisDefiniciePrehliadky In lst

@@ -135,7 +135,7 @@ Partial Public Class EditPrehliadka
 
     Private Sub NaplnPoliaUlohy()
         ' The task type is looked up by its name constant.
-        EditObjectPrehliadka.PlanAktivita = DatoveFunkcieEcosun.GetTypAktivityByNazov(Konstanty.STR_TypUlohyPrehliadkyVtz, EditUnitOfWork, True)
+        EditObjectPrehliadka.PlanAktivita = DatoveFunkcieEcosun.GetTypAktivityByNazov(EcoSun.Data.Konstanty.STR_TypUlohyPrehliadkyVtz, EditUnitOfWork, True)
         ' The task text is copied from the title and description at every save, so edits made to
         ' them elsewhere are replaced.
         EditObjectPrehliadka.Zadanie = GetTitle()

@@ -113,9 +113,9 @@ Partial Public Class EditPrehliadka
 
         ' Shown is raised only on the first display, so these items are added once per form
         ' instance.
-        Me.BComboBoxEditVykonavatel.Properties.Items.Add(Konstanty.STR_VykonavatelOpravnenaOsoba)
-        Me.BComboBoxEditVykonavatel.Properties.Items.Add(Konstanty.STR_VykonavatelReviznyTechnik)
-        Me.BComboBoxEditVykonavatel.Properties.Items.Add(Konstanty.STR_VykonavatelIna)
+        Me.BComboBoxEditVykonavatel.Properties.Items.Add(EcoSun.Data.Konstanty.STR_VykonavatelOpravnenaOsoba)
+        Me.BComboBoxEditVykonavatel.Properties.Items.Add(EcoSun.Data.Konstanty.STR_VykonavatelReviznyTechnik)
+        Me.BComboBoxEditVykonavatel.Properties.Items.Add(EcoSun.Data.Konstanty.STR_VykonavatelIna)
 
 
         Me.NastavDokoncenie(False)
@@ -373,7 +373,7 @@ Partial Public Class EditPrehliadka
             ' A retired device is marked unfit for operation with today's retirement date. The
             ' return skips the recalculation below.
             If Me.EditObjectPrehliadka.Vyradene = True Then
-                Dim stavVyradene = DatoveFunkcieEcosun.GetStavZariadeniaByNazov(Konstanty.STR_ZariadenieVyradeneZPrevadzky, CType(Me.EditUnitOfWork, UnitOfWorkEcoSun), True)
+                Dim stavVyradene = DatoveFunkcieEcosun.GetStavZariadeniaByNazov(EcoSun.Data.Konstanty.STR_ZariadenieVyradeneZPrevadzky, CType(Me.EditUnitOfWork, UnitOfWorkEcoSun), True)
                 zariadenie.Stav = stavVyradene
                 zariadenie.SetMemberValue("VyhovujePrevadzke", False)
                 zariadenie.DatumVyradenia = Today

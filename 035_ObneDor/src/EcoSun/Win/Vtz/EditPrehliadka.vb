@@ -62,7 +62,7 @@ Partial Public Class EditPrehliadka
 
         ' The background colour is set even in design mode, so the designer shows the inspection
         ' colour.
-        Me.BarBackgroundColor = Konstanty.BackColorPrehliadka
+        Me.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPrehliadka
 
     End Sub
 
@@ -167,7 +167,7 @@ Partial Public Class EditPrehliadka
         Me.BindXpoTextEdit(Me.BTextEditPocetNedostatkov, tPrehliadka.Fields.PocetNedostatkov.PropertyName)
 
         ' The caption comes from a shared constant, which overrides the text set in the designer.
-        Me.BCheckDokoncena.Text = Konstanty.STR_PopisAktivityPrehliadkyVtz
+        Me.BCheckDokoncena.Text = EcoSun.Data.Konstanty.STR_PopisAktivityPrehliadkyVtz
 
         Me.BindXpoRtfPanel(Me.RtFpanelPoznamka, tPrehliadka.Fields.Poznamka.PropertyName)
 

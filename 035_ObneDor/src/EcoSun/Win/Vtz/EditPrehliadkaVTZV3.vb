@@ -384,7 +384,7 @@ Public Class EditPrehliadkaVTZV3
 
         If AplikaciaData.DajViditelnost("VtzModulyRevizneSpravy") Then
             ' For Hydranty equipment the copy and unlock items are hidden.
-            If Not EditObjectPrehliadka.Zariadenie Is Nothing AndAlso EditObjectPrehliadka.Zariadenie.DruhVtz = EnumDruhVTZ.Hydranty Then
+            If Not EditObjectPrehliadka.Zariadenie Is Nothing AndAlso EditObjectPrehliadka.Zariadenie.DruhVtz = EnumDruhVTZ.Hydrant Then
                 panelReviznaSprava.LayoutControlItemKopirovatRS.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                 panelReviznaSprava.LayoutControlItemUnlock.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             Else
@@ -397,7 +397,7 @@ Public Class EditPrehliadkaVTZV3
     Private Sub NaplnPoliaUlohy()
         ' Fills the fields inherited from tUloha: the activity type by its configured name,
         ' Zadanie from the current title, and PopisUlohy from PopisPrehliadky.
-        EditObjectPrehliadka.PlanAktivita = DatoveFunkcieEcoSun.GetTypAktivityByNazov(Konstanty.STR_TypUlohyPrehliadkyVtz, EditUnitOfWork, True)
+        EditObjectPrehliadka.PlanAktivita = DatoveFunkcieEcoSun.GetTypAktivityByNazov(EcoSun.Data.Konstanty.STR_TypUlohyPrehliadkyVtz, EditUnitOfWork, True)
         EditObjectPrehliadka.Zadanie = GetTitle()
         EditObjectPrehliadka.PopisUlohy = EditObjectPrehliadka.PopisPrehliadky
     End Sub
@@ -937,7 +937,7 @@ Public Class EditPrehliadkaVTZV3
         ' Reports exist only for finished inspections. Hydranty equipment uses the fixed report
         ' layouts selected in ZobrazReviznuSpravuPHP_AktualnyUOW.
         If EditObjectPrehliadka.Dokoncene Then
-            If Not EditObjectPrehliadka.Zariadenie Is Nothing AndAlso EditObjectPrehliadka.Zariadenie.DruhVtz = EnumDruhVTZ.Hydranty Then
+            If Not EditObjectPrehliadka.Zariadenie Is Nothing AndAlso EditObjectPrehliadka.Zariadenie.DruhVtz = EnumDruhVTZ.Hydrant Then
                 ZobrazReviznuSpravuPHP_AktualnyUOW(EditObjectPrehliadka, AplikaciaWin)
             Else
                 EditPrehliadkaVTZV3.ZobrazRevizneSpravy_AktualnyUOW(EditObjectPrehliadka, AplikaciaWin)
@@ -1115,7 +1115,7 @@ Public Class EditPrehliadkaVTZV3
             If EditObjectPrehliadka.Vyradene Then
                 ' A retired result sets the configured retired state, VyhovujePrevadzke False and
                 ' today's date as DatumVyradenia, then returns before the recheck below.
-                Dim stav As tStavZariadenia = DatoveFunkcieEcoSun.GetStavZariadeniaByNazov(Konstanty.STR_ZariadenieVyradeneZPrevadzky, EditUnitOfWork, True)
+                Dim stav As tStavZariadenia = DatoveFunkcieEcoSun.GetStavZariadeniaByNazov(EcoSun.Data.Konstanty.STR_ZariadenieVyradeneZPrevadzky, EditUnitOfWork, True)
                 zariadenie.Stav = stav
                 zariadenie.SetMemberValue("VyhovujePrevadzke", False)
                 zariadenie.DatumVyradenia = Today

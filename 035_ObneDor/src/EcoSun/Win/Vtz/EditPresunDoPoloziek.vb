@@ -238,7 +238,7 @@ Public Class EditPresunDoPoloziek
         End If
 
 
-        If lDruhVTZ = EnumDruhVTZ.PoziarnyUzaver Then
+        If lDruhVTZ = EnumDruhVTZ.Uzavery Then
             lNovaPolozka.DruhZariadeniaUzaver = CType(lAktualnyZaznam, tVtzPoziarnyUzaver).DruhZariadeniaUzaver
         End If
 
@@ -246,23 +246,23 @@ Public Class EditPresunDoPoloziek
 
         ' Each kind is cast to its own subtype to read UmiestnenieObjekt and Prehliadky. A kind
         ' not listed here leaves both Nothing, and the inspection step is then skipped.
-        If lDruhVTZ = EnumDruhVTZ.Elektricke Then
+        If lDruhVTZ = EnumDruhVTZ.Elektrické Then
             nUmiestnenie = CType(lAktualnyZaznam, tVtzZariadenieElektricke).UmiestnenieObjekt
             nPrehliadky = CType(lAktualnyZaznam, tVtzZariadenieElektricke).Prehliadky
 
-        ElseIf lDruhVTZ = EnumDruhVTZ.Zdvihacie Then
+        ElseIf lDruhVTZ = EnumDruhVTZ.Zdvíhacie Then
             nUmiestnenie = CType(lAktualnyZaznam, tVtzZariadenieZdvihacie).UmiestnenieObjekt
             nPrehliadky = CType(lAktualnyZaznam, tVtzZariadenieZdvihacie).Prehliadky
 
-        ElseIf lDruhVTZ = EnumDruhVTZ.Tlakove Then
+        ElseIf lDruhVTZ = EnumDruhVTZ.Tlakové Then
             nUmiestnenie = CType(lAktualnyZaznam, tVtzZariadenieTlakove).UmiestnenieObjekt
             nPrehliadky = CType(lAktualnyZaznam, tVtzZariadenieTlakove).Prehliadky
 
-        ElseIf lDruhVTZ = EnumDruhVTZ.Plynove Then
+        ElseIf lDruhVTZ = EnumDruhVTZ.Plynové Then
             nUmiestnenie = CType(lAktualnyZaznam, tVtzZariadeniePlynove).UmiestnenieObjekt
             nPrehliadky = CType(lAktualnyZaznam, tVtzZariadeniePlynove).Prehliadky
 
-        ElseIf lDruhVTZ = EnumDruhVTZ.Draha Then
+        ElseIf lDruhVTZ = EnumDruhVTZ.Dráha Then
             nUmiestnenie = CType(lAktualnyZaznam, tVtzZariadenieDraha).UmiestnenieObjekt
             nPrehliadky = CType(lAktualnyZaznam, tVtzZariadenieDraha).Prehliadky
 
@@ -270,7 +270,7 @@ Public Class EditPresunDoPoloziek
             nUmiestnenie = CType(lAktualnyZaznam, tVtzZariadeniePHP).UmiestnenieObjekt
             nPrehliadky = CType(lAktualnyZaznam, tVtzZariadeniePHP).Prehliadky
 
-        ElseIf lDruhVTZ = EnumDruhVTZ.PoziarnyUzaver Then
+        ElseIf lDruhVTZ = EnumDruhVTZ.Uzavery Then
             nUmiestnenie = CType(lAktualnyZaznam, tVtzPoziarnyUzaver).UmiestnenieObjekt
             nPrehliadky = CType(lAktualnyZaznam, tVtzPoziarnyUzaver).Prehliadky
 
@@ -278,7 +278,7 @@ Public Class EditPresunDoPoloziek
             nUmiestnenie = CType(lAktualnyZaznam, tVtzZariadenieHydrant).UmiestnenieObjekt
             nPrehliadky = CType(lAktualnyZaznam, tVtzZariadenieHydrant).Prehliadky
 
-        ElseIf lDruhVTZ = EnumDruhVTZ.Nezaradene Then
+        ElseIf lDruhVTZ = EnumDruhVTZ.Nezaradené Then
             nUmiestnenie = CType(lAktualnyZaznam, tVtzZariadenieNezaradene).UmiestnenieObjekt
             nPrehliadky = CType(lAktualnyZaznam, tVtzZariadenieNezaradene).Prehliadky
         End If

@@ -272,7 +272,7 @@ Public Class EditReviznaSprava
             If lAktualneZariadenie.Skupina IsNot Nothing Then
                 'Znizila som aplikovat RS pri spoločnych zariadeniach.
             End If
-            If druhVtz = EnumDruhVTZ.Elektro Then
+            If druhVtz = EnumDruhVTZ.Elektrické Then
                 typCiselnika = CType(lAktualneZariadenie, tVtzZariadenieElektricke).TypZariadeniaElektricke
                 If DataSpolFun.MaHodnotu(typCiselnika) Then
                 End If
@@ -291,7 +291,7 @@ Public Class EditReviznaSprava
     Public Sub UrobKolekciuTextReviz(ByVal druhVtz As EnumDruhVTZ, eTez As EnumTypCiselnika, skupina As tCisKategoriaReviznejSpravy, druhPrehliadky As tDruhPrehliadky, ByVal sortProp As SortProperty, druhTextu As EnumDruhTextu)
         Dim vseobecny As Boolean = False
 
-        If druhVtz = EnumDruhVTZ.Elektro Then
+        If druhVtz = EnumDruhVTZ.Elektrické Then
             If DataSpolFun.MaHodnotu(eTez) Then
                 vseobecny = True
             End If
@@ -343,7 +343,7 @@ Public Class EditReviznaSprava
     ''' any type match.
     ''' </summary>
     Public Sub UrobKolekciuTextReviz(ByVal druhVtz As EnumDruhVTZ, eTez As EnumTypCiselnika, skupina As tCisKategoriaReviznejSpravy, ByVal sortProp As SortProperty, druhTextu As EnumDruhTextu)
-        If druhVtz = EnumDruhVTZ.Elektro Then
+        If druhVtz = EnumDruhVTZ.Elektrické Then
             If DataSpolFun.MaHodnotu(eTez) Then
                 If eTez = EnumTypCiselnika.Elektroprivody Or eTez = EnumTypCiselnika.Rozvadzace Then
                     collVzorText = New XPCollectionSun(EditUnitOfWork, GetType(tTextReviznejSpravy), CriteriaOperator.Parse("DruhVtz = ? AND KategReviznejSpravy = ? AND TypZariadeniaElektricke = ? AND DruhPrehliadky IS NULL AND DruhTextu = ?", druhVtz, skupina, eTez.ToString, druhTextu), New SortProperty() {sortProp})
@@ -363,7 +363,7 @@ Public Class EditReviznaSprava
     End Sub
 
     Public Sub UrobKolekciuTextReviz(ByVal druhVtz As EnumDruhVTZ, eTez As EnumTypCiselnika, druhPrehliadky As tDruhPrehliadky, ByVal sortProp As SortProperty, druhTextu As EnumDruhTextu)
-        If druhVtz = EnumDruhVTZ.Elektro Then
+        If druhVtz = EnumDruhVTZ.Elektrické Then
             If DataSpolFun.MaHodnotu(eTez) Then
                 If eTez = EnumTypCiselnika.Elektroprivody Or eTez = EnumTypCiselnika.Rozvadzace Then
                     collVzorText = New XPCollectionSun(EditUnitOfWork, GetType(tTextReviznejSpravy), CriteriaOperator.Parse("DruhVtz = ? AND KategReviznejSpravy IS NULL AND TypZariadeniaElektricke = ? AND DruhPrehliadky = ? AND DruhTextu = ?", druhVtz, eTez.ToString, druhPrehliadky, druhTextu), New SortProperty() {sortProp})
@@ -384,7 +384,7 @@ Public Class EditReviznaSprava
 
 
     Public Sub UrobKolekciuTextReviz(ByVal druhVtz As EnumDruhVTZ, eTez As EnumTypCiselnika, ByVal sortProp As SortProperty, druhTextu As EnumDruhTextu)
-        If druhVtz = EnumDruhVTZ.Elektro Then
+        If druhVtz = EnumDruhVTZ.Elektrické Then
             If DataSpolFun.MaHodnotu(eTez) Then
                 If eTez = EnumTypCiselnika.Elektroprivody Or eTez = EnumTypCiselnika.Rozvadzace Then
                     collVzorText = New XPCollectionSun(EditUnitOfWork, GetType(tTextReviznejSpravy), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND KategReviznejSpravy IS NULL AND DruhPrehliadky IS NULL AND DruhTextu = ?", druhVtz, eTez.ToString, druhTextu), New SortProperty() {sortProp})
@@ -443,7 +443,7 @@ Public Class EditReviznaSprava
         Dim druhVtz As EnumDruhVTZ
         If lAktualneZariadenie IsNot Nothing Then
             druhVtz = lAktualneZariadenie.DruhVtz
-            If druhVtz = EnumDruhVTZ.Elektro Then
+            If druhVtz = EnumDruhVTZ.Elektrické Then
                 eTez = CType(lAktualneZariadenie, tVtzZariadenieElektricke).TypZariadeniaElektricke
                 If DataSpolFun.MaHodnotu(eTez) Then
                     BindujVzoroveTexty(lAktualneZariadenie.DruhVtz, eTez, lAktualneZariadenie.Skupina.KategReviznejSpravy, lAktualnaPrehliadka.DruhPrehliadky)
@@ -474,7 +474,7 @@ Public Class EditReviznaSprava
 
         If lAktualneZariadenie IsNot Nothing Then
             druhVtz = lAktualneZariadenie.DruhVtz
-            If druhVtz = EnumDruhVTZ.Elektro Then
+            If druhVtz = EnumDruhVTZ.Elektrické Then
                 eTez = CType(lAktualneZariadenie, tVtzZariadenieElektricke).TypZariadeniaElektricke
                 If DataSpolFun.MaHodnotu(eTez) Then
                     BindujVzoroveTexty(lAktualneZariadenie.DruhVtz, eTez, lAktualneZariadenie.Skupina.KategReviznejSpravy, lAktualnaPrehliadka.DruhPrehliadky)

@@ -299,7 +299,7 @@ Public Class EditReviznaSpravaN
 
             If lAktualneZariadenie.Skupina IsNot Nothing Then
             End If
-            If lEnumDruhVtz = EnumDruhVTZ.Elektricke Then
+            If lEnumDruhVtz = EnumDruhVTZ.Elektrické Then
                 lEnumTypCiselnika = (CType(lAktualneZariadenie, tVtzZariadenieElektricke).TypZariadeniaElektricke)
                 If DataSpolFun.MaHodnotu(lEnumTypCiselnika) Then
                 End If
@@ -316,7 +316,7 @@ Public Class EditReviznaSpravaN
     Public Sub UrobKolekciuTextReviz(ByVal druhVtz As EnumDruhVTZ, ByVal eTez As EnumTypCiselnika, ByVal skupina As tCisKategoriaReviznejSpravy, ByVal druhPrehliadky As tDruhPrehliadky,
                                          ByVal sortProp As SortProperty, Optional druhTextu As EnumDruhTextu = EnumDruhTextu.Text)
         Dim vParametricke = False
-        If druhVtz = EnumDruhVTZ.Elektricke Then
+        If druhVtz = EnumDruhVTZ.Elektrické Then
             If DataSpolFun.MaHodnotu(eTez) Then vParametricke = True
         End If
 
@@ -379,7 +379,7 @@ Public Class EditReviznaSpravaN
 
     Public Sub UrobKolekciuTextReviz(ByVal druhVtz As EnumDruhVTZ, ByVal eTez As EnumTypCiselnika, ByVal skupina As tCisKategoriaReviznejSpravy,
                                          ByVal sortProp As SortProperty, ByVal druhTextu As EnumDruhTextu)
-        If druhVtz = EnumDruhVTZ.Elektricke Then
+        If druhVtz = EnumDruhVTZ.Elektrické Then
             ' Only the types Vyhynute and Nedefinovane are matched by type here. Any other type
             ' falls back to a query with no type condition.
             If DataSpolFun.MaHodnotu(eTez) AndAlso (eTez = EnumTypCiselnika.Vyhynute Or eTez = EnumTypCiselnika.Nedefinovane) Then
@@ -408,7 +408,7 @@ Public Class EditReviznaSpravaN
 
     Public Sub UrobKolekciuTextReviz(ByVal druhVtz As EnumDruhVTZ, ByVal eTez As EnumTypCiselnika, ByVal druhPrehliadky As tDruhPrehliadky,
                                          ByVal sortProp As SortProperty, ByVal druhTextu As EnumDruhTextu)
-        If druhVtz = EnumDruhVTZ.Elektricke Then
+        If druhVtz = EnumDruhVTZ.Elektrické Then
             ' The same type rule applies as in the category overload.
             If DataSpolFun.MaHodnotu(eTez) AndAlso (eTez = EnumTypCiselnika.Vyhynute Or eTez = EnumTypCiselnika.Nedefinovane) Then
                 collVzorText = New XPCollectionSun(EditUnitOfWork, GetType(tTextReviznejSpravy), CriteriaOperator.Parse("DruhVtz = ? AND KategReviznejSpravy IS NULL AND TypZariadeniaElektricke = ? AND DruhPrehliadky = ? AND DruhTextu = ?",
@@ -434,7 +434,7 @@ Public Class EditReviznaSpravaN
 
     Public Sub UrobKolekciuTextReviz(ByVal druhVtz As EnumDruhVTZ, ByVal eTez As EnumTypCiselnika,
                                          ByVal sortProp As SortProperty, ByVal druhTextu As EnumDruhTextu)
-        If druhVtz = EnumDruhVTZ.Elektricke Then
+        If druhVtz = EnumDruhVTZ.Elektrické Then
             ' The same type rule applies, with both category and inspection kind NULL.
             If DataSpolFun.MaHodnotu(eTez) AndAlso (eTez = EnumTypCiselnika.Vyhynute Or eTez = EnumTypCiselnika.Nedefinovane) Then
                 collVzorText = New XPCollectionSun(EditUnitOfWork, GetType(tTextReviznejSpravy), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND KategReviznejSpravy IS NULL AND DruhPrehliadky IS NULL AND DruhTextu = ?",
@@ -481,7 +481,7 @@ Public Class EditReviznaSpravaN
 
             ' The cast assumes every electrical device is a tVtzZariadenieElektricke. Skupina is
             ' dereferenced without a check below, so the device must have a group.
-            If lEnumDruhVtz = EnumDruhVTZ.Elektricke Then
+            If lEnumDruhVtz = EnumDruhVTZ.Elektrické Then
                 lEnumTypCiselnika = CType(lAktualneZariadenie, tVtzZariadenieElektricke).TypZariadeniaElektricke
                 If DataSpolFun.MaHodnotu(lEnumTypCiselnika) Then
                     BindujVzoroveTexty(lAktualneZariadenie.DruhVtz, lEnumTypCiselnika, lAktualneZariadenie.Skupina.KategReviznejSpravy, lAktualnaPrehliadka.DruhPrehliadky)
@@ -515,7 +515,7 @@ Public Class EditReviznaSpravaN
 
             lEnumDruhVtz = CType(lAktualneZariadenie.DruhVtz, EnumDruhVTZ)
 
-            If lEnumDruhVtz = EnumDruhVTZ.Elektricke Then
+            If lEnumDruhVtz = EnumDruhVTZ.Elektrické Then
                 lEnumTypCiselnika = CType(lAktualneZariadenie, tVtzZariadenieElektricke).TypZariadeniaElektricke
                 If DataSpolFun.MaHodnotu(lEnumTypCiselnika) Then
                     BindujVzoroveTexty(lAktualneZariadenie.DruhVtz, lEnumTypCiselnika, lAktualneZariadenie.Skupina.KategReviznejSpravy, lAktualnaPrehliadka.DruhPrehliadky)

@@ -112,7 +112,7 @@ Public Class EditSablonaReviznejSpravy
 
         ' The type is compared by its enum name, for example ElektrickaPripojka is passed as
         ' "ElektrickaPripojka".
-        Dim vListKatRevSprav As New XPCollectionSun(EditUnitOfWork, GetType(tCisKategoriaReviznejSpravy), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektricke, TEZ.ToString))
+        Dim vListKatRevSprav As New XPCollectionSun(EditUnitOfWork, GetType(tCisKategoriaReviznejSpravy), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektrické, TEZ.ToString))
         BindXpoLookup(BLookUpEditXnoKategReviznejSpravy,
                       tCisKategoriaReviznejSpravy.Fields.Nazov.PropertyName,
                       vListKatRevSprav, "KategReviznejSpravy!",
@@ -153,7 +153,7 @@ Public Class EditSablonaReviznejSpravy
             Case EnumDruhVTZ.Drahy
                 BindXpoLookup(BLookUpEditXnoDruhZariadenia, "Popis",
                               New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaDraha)), "DruhZariadenia!", "Popis")
-            Case EnumDruhVTZ.Elektricke
+            Case EnumDruhVTZ.Elektrické
                 BindXpoLookup(BLookUpEditXnoDruhZariadenia, "Popis",
                               New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadenia)), "DruhZariadenia!", "Popis")
                 BindXpoLookup(BLookUpEditXnoDruhMerania, "Nazov", New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania)), "DruhMerania!", "Nazov")
@@ -163,7 +163,7 @@ Public Class EditSablonaReviznejSpravy
                 BindXpoLookup(BLookUpEditXnoDruhZariadenia, "Popis",
                               New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaHydrant)), "DruhZariadenia!", "Popis")
 
-            Case EnumDruhVTZ.Nezaradene
+            Case EnumDruhVTZ.Nezaradené
                 BindXpoLookup(BLookUpEditXnoDruhZariadenia, "Popis",
                               New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaNezaradene)), "DruhZariadenia!", "Popis")
 
@@ -171,11 +171,11 @@ Public Class EditSablonaReviznejSpravy
                 BindXpoLookup(BLookUpEditXnoDruhZariadenia, "Popis",
                               New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaPHP)), "DruhZariadenia!", "Popis")
 
-            Case EnumDruhVTZ.Plynove
+            Case EnumDruhVTZ.Plynové
                 BindXpoLookup(BLookUpEditXnoDruhZariadenia, "Popis",
                               New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaPlynove)), "DruhZariadenia!", "Popis")
 
-            Case EnumDruhVTZ.Tlakove
+            Case EnumDruhVTZ.Tlakové
                 BindXpoLookup(BLookUpEditXnoDruhZariadenia, "Popis",
                               New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaTlakove)), "DruhZariadenia!", "Popis")
 
@@ -183,11 +183,11 @@ Public Class EditSablonaReviznejSpravy
                 BindXpoLookup(BLookUpEditXnoDruhZariadenia, "Popis",
                               New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaUzavery)), "DruhZariadenia!", "Popis")
 
-            Case EnumDruhVTZ.Zdvihacie
+            Case EnumDruhVTZ.Zdvíhacie
                 BindXpoLookup(BLookUpEditXnoDruhZariadenia, "Popis",
                               New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaZdvihacie)), "DruhZariadenia!", "Popis")
 
-            Case EnumDruhVTZ.Kalibracia
+            Case EnumDruhVTZ.Kalibrácia
                 BindXpoLookup(BLookUpEditXnoDruhZariadenia, "Popis",
                               New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaKalibracia)), "DruhZariadenia!", "Popis")
 
@@ -242,11 +242,11 @@ Public Class EditSablonaReviznejSpravy
             Select Case PomDruhVTZ
                 Case EnumDruhVTZ.Drahy
                     MergeFields = "MergeFields_PrehliadkaDraha"
-                Case EnumDruhVTZ.Elektricke
+                Case EnumDruhVTZ.Elektrické
                     MergeFields = "MergeFields_PrehliadkaElektricke"
                 Case EnumDruhVTZ.Hydrant
                     MergeFields = "MergeFields_PrehliadkaHydrant"
-                Case EnumDruhVTZ.Nezaradene
+                Case EnumDruhVTZ.Nezaradené
                     MergeFields = "MergeFields_PrehliadkaNezaradene"
                 Case EnumDruhVTZ.PHP
                     MergeFields = "MergeFields_PrehliadkaPHP"
@@ -255,7 +255,7 @@ Public Class EditSablonaReviznejSpravy
                 ' "Kat.:Rozvod plynu" with kind "Regulačná stanica zemného plynu" gives
                 ' "MergeFields_RozvodPlynu_RegulacnaStanica". With no category chosen, MergeFields
                 ' stays empty.
-                Case EnumDruhVTZ.Plynove
+                Case EnumDruhVTZ.Plynové
 
                     If DataSpolFun.MaHodnotu(BLookUpEditXnoKategReviznejSpravy.EditValue) Then
                         Kategoria = CType(BLookUpEditXnoKategReviznejSpravy.EditValue, tCisKategoriaReviznejSpravy).Nazov
@@ -289,13 +289,13 @@ Public Class EditSablonaReviznejSpravy
                         End If
                     End If
 
-                Case EnumDruhVTZ.Tlakove
+                Case EnumDruhVTZ.Tlakové
                     MergeFields = "MergeFields_PrehliadkaTlakove"
                 Case EnumDruhVTZ.Uzavery
                     MergeFields = "MergeFields_PoziarnyUzaver"
-                Case EnumDruhVTZ.Zdvihacie
+                Case EnumDruhVTZ.Zdvíhacie
                     MergeFields = "MergeFields_PrehliadkaZdvihacie"
-                Case EnumDruhVTZ.Kalibracia
+                Case EnumDruhVTZ.Kalibrácia
                     MergeFields = "MergeFields_PrehliadkaKalibracia"
             End Select
         Else
@@ -306,32 +306,32 @@ Public Class EditSablonaReviznejSpravy
                 Case EnumDruhVTZ.Drahy
                     MergeFields = "MergeFields_ZariadenieDraha"
                     Entita = GetType(tVtzZariadenieDraha)
-                Case EnumDruhVTZ.Elektricke
+                Case EnumDruhVTZ.Elektrické
                     MergeFields = "MergeFields_ZariadenieElektricke"
                     Entita = GetType(tVtzZariadenieElektricke)
                 Case EnumDruhVTZ.Hydrant
 
                     MergeFields = "MergeFields_ZariadenieHydrant"
                     Entita = GetType(tVtzZariadenieHydrant)
-                Case EnumDruhVTZ.Nezaradene
+                Case EnumDruhVTZ.Nezaradené
                     MergeFields = "MergeFields_ZariadenieNezaradene"
                     Entita = GetType(tVtzZariadenieNezaradene)
                 Case EnumDruhVTZ.PHP
                     MergeFields = "MergeFields_ZariadeniePHP"
                     Entita = GetType(tVtzZariadeniePHP)
-                Case EnumDruhVTZ.Plynove
+                Case EnumDruhVTZ.Plynové
                     MergeFields = "MergeFields_ZariadeniePlynove"
                     Entita = GetType(tVtzZariadeniePlynove)
-                Case EnumDruhVTZ.Tlakove
+                Case EnumDruhVTZ.Tlakové
                     MergeFields = "MergeFields_ZariadenieTlakove"
                     Entita = GetType(tVtzZariadenieTlakove)
                 Case EnumDruhVTZ.Uzavery
                     MergeFields = "MergeFields_PoziarnyUzaver"
                     Entita = GetType(tVtzPoziarnyUzaver)
-                Case EnumDruhVTZ.Zdvihacie
+                Case EnumDruhVTZ.Zdvíhacie
                     MergeFields = "MergeFields_ZariadenieZdvihacie"
                     Entita = GetType(tVtzZariadenieZdvihacie)
-                Case EnumDruhVTZ.Kalibracia
+                Case EnumDruhVTZ.Kalibrácia
                     MergeFields = "MergeFields_ZariadenieKalibracia"
                     Entita = GetType(tVtzZariadenieKalibracia)
 
@@ -350,7 +350,7 @@ Public Class EditSablonaReviznejSpravy
         If Not DataSpolFun.MaHodnotu(BImageComboBoxEditDruhVTZ.EditValue) Then Return
         Dim PomDruhVTZ As EnumDruhVTZ = BImageComboBoxEditDruhVTZ.EditValue
         If DataSpolFun.MaHodnotu(PomDruhVTZ) Then
-            If PomDruhVTZ = EnumDruhVTZ.Elektricke Then SetTEZ()
+            If PomDruhVTZ = EnumDruhVTZ.Elektrické Then SetTEZ()
         End If
         NastavTypSablony()
     End Sub

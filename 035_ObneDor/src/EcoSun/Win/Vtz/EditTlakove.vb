@@ -42,8 +42,8 @@ Partial Public Class EditTlakove
   Private Sub InitProperties()
     ' The kind is set before the lookups below, which list only groups and measurement types of
     ' the pressure kind.
-    CType(Me.EditObject, Data.tZariadenie).DruhVtz = EnumDruhVTZ.Tlakove
-    oPomocnyObjekt = EnumDruhVTZ.Tlakove
+    CType(Me.EditObject, Data.tZariadenie).DruhVtz = EnumDruhVTZ.Tlakové
+    oPomocnyObjekt = EnumDruhVTZ.Tlakové
     BTextEditEvidCislo.Init(EditUnitOfWork, GetType(Data.tVtzZariadenieTlakove), Data.tVtzZariadenieTlakove.Fields.EvidencneCislo.PropertyName)
     BindXpoTextEdit(BTextEditEvidCislo, tVtzZariadenieTlakove.Fields.EvidencneCislo.PropertyName)
     BindXpoTextEdit(BTextEditNazov, tVtzZariadenieTlakove.Fields.Nazov.PropertyName)
@@ -109,8 +109,8 @@ Partial Public Class EditTlakove
     BindXpoLookup(BLookUpEditXnoUmiestnenie, tUmiestnenie.Fields.Popis.PropertyName, New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(Data.tUmiestnenie)), "UmiestnenieObjekt!", New String() {tUmiestnenie.Fields.Popis.PropertyName})
     ' Only groups whose DruhVtz is Tlakove are offered, so a group of another equipment kind
     ' cannot be chosen.
-    BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(Data.tSkupinaVtz), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ? ", EnumDruhVTZ.Tlakove)), tVtzZariadenieTlakove.Fields.Skupina.PropertyName & "!", New String() {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
-    BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(Data.tDruhMerania), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Tlakove)), tVtzZariadenieTlakove.Fields.DruhMerania.PropertyName & "!", New String() {tDruhMerania.Fields.Nazov.PropertyName})
+    BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(Data.tSkupinaVtz), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ? ", EnumDruhVTZ.Tlakové)), tVtzZariadenieTlakove.Fields.Skupina.PropertyName & "!", New String() {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
+    BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(Data.tDruhMerania), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Tlakové)), tVtzZariadenieTlakove.Fields.DruhMerania.PropertyName & "!", New String() {tDruhMerania.Fields.Nazov.PropertyName})
     BindXpoLookup(BLookUpEditXnoZariadenieElektricke, tVtzZariadenieElektricke.Fields.Popis.PropertyName, New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(Data.tVtzZariadenieElektricke)), tVtzZariadenieTlakove.Fields.ZariadenieElektricke.PropertyName & "!", New String() {tVtzZariadenieElektricke.Fields.Popis.PropertyName, tVtzZariadenieElektricke.Fields.SerioveCislo.PropertyName})
     BindXpoLookup(BLookUpEditXnoZodpovedny, tUzivatel.Fields.LoginMeno.PropertyName, New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(tUzivatel)), tVtzZariadenieTlakove.Fields.Technik.PropertyName & "!", New String() {tUzivatel.Fields.LoginMeno.PropertyName, tUzivatel.Fields.Priezvisko.PropertyName, tUzivatel.Fields.Meno.PropertyName})
     BindXpoLookup(BLookUpEditXnoStav, tStavZariadenia.Fields.Nazov.PropertyName, New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(Data.tStavZariadenia)), tVtzZariadenieTlakove.Fields.Stav.PropertyName & "!", New String() {tStavZariadenia.Fields.Nazov.PropertyName})

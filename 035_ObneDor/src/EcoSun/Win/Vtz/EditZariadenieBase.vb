@@ -55,7 +55,7 @@ Public Sub New()
                 Exit Sub
             End If
         End If
-        BarBackgroundColor = Konstanty.BackColorZariadenie
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorZariadenie
     End Sub
     Public Overrides Function BeforeSave(TypSave As SavedType) As OdpovedPredSaved
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
@@ -151,7 +151,7 @@ Public Sub New()
                 ' Creating the row in EditUnitOfWork commits it together with the device.
                 TP = New tTechnickyParameter(CType(EditUnitOfWork, UnitOfWorkEcoSun))
                 PoradieRiadku += 1
-                TP.PoradieRiadku = PoradieRiadku
+                TP.iPoradieRiadku = PoradieRiadku
                 TP.Nazov = cis.Nazov
                 TP.Hodnota = cis.Hodnota
                 TP.MernaJednotka = cis.MernaJednotka
@@ -185,16 +185,16 @@ Public Sub New()
                         ' The viewing group's Id is always appended. Example: chain "7;3" with
                         ' viewing group 12 gives "7;3;12".
                         PravaZariadenie &= ";" & SkupinaOtvorSP.Id
-                        EditObjectZariadenie.PravaRead = PravaZariadenie
-                        EditObjectZariadenie.PravaWrite = PravaZariadenie
-                        EditObjectZariadenie.PravaDelete = PravaZariadenie
+                        EditObjectZariadenie.iPravaRead = PravaZariadenie
+                        EditObjectZariadenie.iPravaWrite = PravaZariadenie
+                        EditObjectZariadenie.iPravaDelete = PravaZariadenie
                         ' Every inspection of the device gets the same rights string as the
                         ' device.
                         For Each EPrehliadka As tPrehliadka In EditObjectZariadenie.PrehliadkyZariadenia
 
-                            EPrehliadka.PravaRead = PravaZariadenie
-                            EPrehliadka.PravaWrite = PravaZariadenie
-                            EPrehliadka.PravaDelete = PravaZariadenie
+                            EPrehliadka.iPravaRead = PravaZariadenie
+                            EPrehliadka.iPravaWrite = PravaZariadenie
+                            EPrehliadka.iPravaDelete = PravaZariadenie
                         Next
                     End If
 

@@ -43,7 +43,7 @@ Namespace EcoSun.Win.Vtz
         Public Shared Sub NastavTEZPodlaDruhuVtz(ByVal LookUpTEZ As bImageComboBoxEdit, ByVal LookUpDruhVtz As bImageComboBoxEdit, ByVal LayoutTEZ As DevExpress.XtraLayout.LayoutControlItem)
             If DataSpolFun.MaHodnotu(LookUpDruhVtz.EditValue) Then
                 Dim lDruhVTZ As EnumDruhVTZ = CInt(LookUpDruhVtz.EditValue)
-                If lDruhVTZ = EnumDruhVTZ.Elektricke Then
+                If lDruhVTZ = EnumDruhVTZ.Elektrické Then
                     LookUpTEZ.Enabled = True
                     LayoutTEZ.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                 Else
@@ -174,7 +174,7 @@ Namespace EcoSun.Win.Vtz
 
                 lTypZariadenia = CInt(LookUpTEZ.EditValue)
                 If lTypZariadenia <> 0 Then
-                    DirectCast(LookUp.Properties.DataSource, XPCollectionSun).Criteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektricke, lTypZariadenia.ToString)
+                    DirectCast(LookUp.Properties.DataSource, XPCollectionSun).Criteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektrické, lTypZariadenia.ToString)
                     If DataSpolFun.MaHodnotu(CType(LookUp, DevExpress.XtraEditors.BaseEdit).EditValue) Then
                         'Nastav EditValue na NULL, len ak záznam, ktorý ma nastaveny EditValue neprejde filterom 
                         If CType(LookUp, DevExpress.XtraEditors.BaseEdit).EditValue.TypZariadeniaElektricke <> lTypZariadenia Then

@@ -49,8 +49,8 @@ Partial Public Class EditZdvihacie
     Private Sub InitProperties()
         ' The record's kind is set to Zdvihacie every time the form opens, whatever value it held
         ' before. The group and measurement lookups below filter on the same kind.
-        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Zdvihacie
-        oPomocnyObjekt = EnumDruhVTZ.Zdvihacie
+        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Zdvíhacie
+        oPomocnyObjekt = EnumDruhVTZ.Zdvíhacie
         BTextEditEvidCislo.Init(EditUnitOfWork, GetType(tVtzZariadenieZdvihacie), tVtzZariadenieZdvihacie.Fields.EvidencneCislo.PropertyName)
         BindXpoTextEdit(BTextEditEvidCislo, tVtzZariadenieZdvihacie.Fields.EvidencneCislo.PropertyName)
         BindXpoTextEdit(BTextEditNazov, tVtzZariadenieZdvihacie.Fields.Nazov.PropertyName)
@@ -98,13 +98,13 @@ Partial Public Class EditZdvihacie
         BindXpoLookup(BLookUpEditXnoZeriavovaDraha, tVtzZariadenieDraha.Fields.Popis.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tVtzZariadenieDraha)), tVtzZariadenieZdvihacie.Fields.ZariadenieDraha.PropertyName & "!", {tVtzZariadenieDraha.Fields.Popis.PropertyName, tVtzZariadenieDraha.Fields.SerioveCislo.PropertyName})
         ' Only groups whose DruhVtz is Zdvihacie are offered. This must stay in step with the kind
         ' set at the start of InitProperties, or the current group may not appear in the list.
-        BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Zdvihacie)), tVtzZariadenieZdvihacie.Fields.Skupina.PropertyName & "!", {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
+        BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Zdvíhacie)), tVtzZariadenieZdvihacie.Fields.Skupina.PropertyName & "!", {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
         ' The binding target is a literal property name, unlike the Fields-based names around it.
         BindXpoLookup(BLookUpEditXnoUmiestnenie, tUmiestnenie.Fields.Popis.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tUmiestnenie)), "UmiestnenieObjekt!", {tUmiestnenie.Fields.Popis.PropertyName})
         BEnumGridLookUpEditTypZdvihaciehoZariadenia.SetParams(Me, tVtzZariadenieZdvihacie.Fields.TypZariadeniaZdvihacie.PropertyName, GetType(EnumTypZdvihaciehoZariadenia), False)
         ' The filter is the same as for groups, so only measurement types for lifting equipment
         ' are listed.
-        BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Zdvihacie)), tVtzZariadenieZdvihacie.Fields.DruhMerania.PropertyName & "!", {tDruhMerania.Fields.Nazov.PropertyName})
+        BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Zdvíhacie)), tVtzZariadenieZdvihacie.Fields.DruhMerania.PropertyName & "!", {tDruhMerania.Fields.Nazov.PropertyName})
         BindXpoLookup(BLookUpEditXnoDruhZariadenia, tDruhZariadeniaZdvihacie.Fields.Popis.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaZdvihacie)), tVtzZariadenieZdvihacie.Fields.DruhZariadeniaZdvihacie.PropertyName & "!", {tDruhZariadeniaZdvihacie.Fields.Popis.PropertyName})
         BindXpoLookup(BLookUpEditXnoZodpovedny, tUzivatel.Fields.LoginMeno.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tUzivatel)), tVtzZariadenieZdvihacie.Fields.Technik.PropertyName & "!", {tUzivatel.Fields.LoginMeno.PropertyName, tUzivatel.Fields.Priezvisko.PropertyName, tUzivatel.Fields.Meno.PropertyName})
 

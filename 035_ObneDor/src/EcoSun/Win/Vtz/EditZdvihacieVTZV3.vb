@@ -46,8 +46,8 @@ Public Class EditZdvihacieVTZV3
     Private Sub InitProperties()
         ' Forces the kind on every edit object opened outside design mode, whether it is new or
         ' already stored.
-        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Zdvihacie
-        Me.oPomocnyObjekt = EnumDruhVTZ.Zdvihacie
+        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Zdvíhacie
+        Me.oPomocnyObjekt = EnumDruhVTZ.Zdvíhacie
         InicializujNahladObrazkaZariadenia()
 
         ' ******************** Bind data entities to form
@@ -69,7 +69,7 @@ Public Class EditZdvihacieVTZV3
             .SetParams(Me, tVtzZariadenieZdvihacie.Fields.TypZariadeniaZdvihacie.PropertyName, GetType(EnumTypZdvihaciehoZariadenia), False)
         End With
         ' Only groups whose DruhVtz is Zdvihacie are offered.
-        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, "SkupinaKod", New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse(tSkupinaVtz.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Zdvihacie)), tZariadenie.Fields.Skupina.PropertyName, New String() {"SkupinaKod", "SkupinaNazov"})
+        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, "SkupinaKod", New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse(tSkupinaVtz.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Zdvíhacie)), tZariadenie.Fields.Skupina.PropertyName, New String() {"SkupinaKod", "SkupinaNazov"})
 
         BindXpoDateEdit(SubFormZariadenieVTZ1.BDateEditDatumZaradenia, tZariadenie.Fields.DatumZaradenia.PropertyName)
         BindXpoGridLookup(SubFormZariadenieVTZ1.BGridLookUpEditXnoOrganizacia, tOrganizacia.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOrganizacia)), tZariadenie.Fields.Organizacia.PropertyName, New String() {tOrganizacia.Fields.Nazov.PropertyName, tOrganizacia.Fields.PostovaAdresa.CelaAdresa.PropertyName})
@@ -109,8 +109,8 @@ Public Class EditZdvihacieVTZV3
             BindXpoTextEdit(.BTextEditPopisZariadenia, tVtzZariadenieZdvihacie.Fields.Popis.PropertyName)
             ' Measurement kinds and technical parameter kinds are limited to the Zdvihacie kind,
             ' as with the group lookup.
-            BindXpoLookup(.BLookUpEditXnoDruhMerania, "Nazov", New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse(tDruhMerania.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Zdvihacie)), tVtzZariadenieZdvihacie.Fields.DruhMerania.PropertyName, New String() {"Nazov"})
-            BindXpoLookup(.BLookUpEditXnoTechnickeParametre, "Nazov", New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse(tDruhTechnickehoParametra.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Zdvihacie)), tVtzZariadenieZdvihacie.Fields.DruhTechnickehoParametra.PropertyName, New String() {"Nazov"})
+            BindXpoLookup(.BLookUpEditXnoDruhMerania, "Nazov", New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse(tDruhMerania.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Zdvíhacie)), tVtzZariadenieZdvihacie.Fields.DruhMerania.PropertyName, New String() {"Nazov"})
+            BindXpoLookup(.BLookUpEditXnoTechnickeParametre, "Nazov", New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse(tDruhTechnickehoParametra.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Zdvíhacie)), tVtzZariadenieZdvihacie.Fields.DruhTechnickehoParametra.PropertyName, New String() {"Nazov"})
             BindXpoLookup(.BLookUpEditXnoDruhZariadenia, "Popis", New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaZdvihacie)), tVtzZariadenieZdvihacie.Fields.DruhZariadeniaZdvihacie.PropertyName, New String() {"Popis"})
 
             BindXpoTextEdit(.BTextEditOsvedcenie, tVtzZariadenieZdvihacie.Fields.Osvedcenie.PropertyName)

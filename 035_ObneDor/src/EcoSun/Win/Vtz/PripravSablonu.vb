@@ -100,7 +100,7 @@ Namespace EcoSun.Win.Vtz
                 If lAktualnaPrehliadka.Zariadenie IsNot Nothing Then
                     Select Case lAktualnaPrehliadka.Zariadenie.DruhVtz
 
-                        Case EnumDruhVTZ.Draha
+                        Case EnumDruhVTZ.Dráha
                             If lAktualnaPrehliadka.ZariadenieDraha.DruhZariadeniaDraha IsNot Nothing Then
                                 holdNazovDruhZariadenia = lAktualnaPrehliadka.ZariadenieDraha.DruhZariadeniaDraha.Popis
                             End If
@@ -147,7 +147,7 @@ Namespace EcoSun.Win.Vtz
                                 holdNazovDruhZariadenia = lAktualnaPrehliadka.ZariadenieZdvihacie.DruhZariadeniaZdvihacie.Popis
                             End If
 
-                        Case EnumDruhVTZ.Kalibracia
+                        Case EnumDruhVTZ.Kalibrácia
                             If lAktualnaPrehliadka.ZariadenieKalibracia.DruhZariadeniaKalibracia IsNot Nothing Then
                                 holdNazovDruhZariadenia = lAktualnaPrehliadka.ZariadenieKalibracia.DruhZariadeniaKalibracia.Popis
                             End If

@@ -165,7 +165,7 @@ Public Class ReviznaSprava
       Case EnumDruhVTZ.Casova_spinacia_hodiny
         Info.Oznam("Rozpracované !")
 
-      Case EnumDruhVTZ.Hydranty
+      Case EnumDruhVTZ.Hydrant
         Select Case druhPrehliadky.Nazov
           Case "Pravidelná prehliadka"
             ' panel is typed Object, so ParentForm.Name is resolved late. The panel must already

@@ -42,8 +42,8 @@ Namespace EcoSun.Win.Vtz
             With SubFormPodrobnosti1
                 ' The criteria limit the lookup lists to kinds that belong to unclassified
                 ' equipment.
-                SpolFun.BindXpoLookup(.BLookUpEditXnoDruhMerania, "Nazov", New XPCollectionSun(uow, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Nezaradene)), "DruhMerania!", New String() {"Nazov"}, Nothing, 0)
-                SpolFun.BindXpoLookup(.BLookUpEditXnoTechnickeParametre, "Nazov", New XPCollectionSun(uow, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Nezaradene)), "DruhTechnickehoParametra!", New String() {"Nazov"}, Nothing, 0)
+                SpolFun.BindXpoLookup(.BLookUpEditXnoDruhMerania, "Nazov", New XPCollectionSun(uow, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Nezaradené)), "DruhMerania!", New String() {"Nazov"}, Nothing, 0)
+                SpolFun.BindXpoLookup(.BLookUpEditXnoTechnickeParametre, "Nazov", New XPCollectionSun(uow, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Nezaradené)), "DruhTechnickehoParametra!", New String() {"Nazov"}, Nothing, 0)
                 SpolFun.BindXpoLookup(.BLookUpEditXnoDruhZariadenia, "Popis", New XPCollectionSun(uow, GetType(tDruhZariadeniaNezaradene)), "DruhZariadeniaNezaradene!", New String() {"Popis"}, Nothing, 0)
                 ' These must stay "Oid" to match the values BindGridLookupByOid supplies.
                 CType(.BLookUpEditXnoDruhMerania.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).ValueMember = "Oid"

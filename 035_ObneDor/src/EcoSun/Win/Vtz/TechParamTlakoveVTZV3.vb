@@ -45,10 +45,10 @@ Public Class TechParamTlakoveVTZV3
         ' limited to the pressure kind.
         SpolFun.BindXpoLookup(SubFormPodrobnosti.BLookUpEditXnoDruhMerania, "Nazov",
                       New XPCollectionSun(Uow, GetType(tDruhMerania),
-                           DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Tlakove)), "DruhMerania!", {"Nazov"})
+                           DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Tlakové)), "DruhMerania!", {"Nazov"})
         SpolFun.BindXpoLookup(SubFormPodrobnosti.BLookUpEditXnoTechnickeParametre, "Nazov",
                               New XPCollectionSun(Uow, GetType(tDruhTechnickehoParametra),
-                                  DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Tlakove)), "DruhTechnickehoParametra!", {"Nazov"})
+                                  DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Tlakové)), "DruhTechnickehoParametra!", {"Nazov"})
         SpolFun.BindXpoLookup(SubFormPodrobnosti.BLookUpEditXnoDruhZariadenia, "Popis",
                               New XPCollectionSun(Uow, GetType(tDruhZariadeniaTlakove)), "DruhZariadeniaTlakove!", {"Popis"})
 

@@ -74,15 +74,15 @@ Public Class uPanelGridCisDefPrehliadky
                 ' The heading is the rule kind, then the grouped value, then the summary. For
                 ' example, zakon with an empty value gives "Vyhláška 508/2009 Z.z." followed by
                 ' the summary.
-                If podlaPredpisu = EnumPodlaPredpisu.zakon Then
+                If podlaPredpisu = EnumPodlaPredpisu.Vyhláška_MPSVR Then
                     info.GroupText = "<color=SlateBlue>Vyhláška</color> "
-                ElseIf podlaPredpisu = EnumPodlaPredpisu.norma Then
+                ElseIf podlaPredpisu = EnumPodlaPredpisu.Norma_CYREZA Then
                     info.GroupText = "<color=SlateBlue>Norma</color> "
                 Else
                     info.GroupText = "<color=SlateBlue>" & podlaPredpisu.ToString & "</color> "
                 End If
 
-                If (podlaPredpisu = EnumPodlaPredpisu.zakon) AndAlso (String.IsNullOrEmpty(info.GroupValueText)) Then
+                If (podlaPredpisu = EnumPodlaPredpisu.Vyhláška_MPSVR) AndAlso (String.IsNullOrEmpty(info.GroupValueText)) Then
                     info.GroupText += "<color=SlateBlue>508/2009 Z.z.</color> "
                 Else
                     info.GroupText += "<color=SlateBlue>" & info.GroupValueText & "</color> "

@@ -18,7 +18,7 @@ Public Class uPanelGridPorucha
     End Sub
 
     Public Overrides Sub SetBarBackgroundColor()
-        MyBase.BarBackgroundColor = Data.Konstanty.BackColorPorucha
+        MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPorucha
     End Sub
 
     Public Overrides Sub NastavViditelnostZalozky(ByVal koho As String)

@@ -14,7 +14,7 @@ Public Class uPanelGridPrehliadky
     Inherits uPanelGrid
 
     Public Overrides Sub SetBarBackgroundColor()
-        BarBackgroundColor = Konstanty.BackColorPrehliadka
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPrehliadka
     End Sub
 
     Public Sub New()
@@ -64,7 +64,7 @@ Public Class uPanelGridPrehliadky
 
             'dosadenie nove vytvorenej kolekcie tReviznaSpravaKapitoly do prveho oDS
             oCollection = New XPCollectionSun(Uow, GetType(tReviznaSpravaKapitoly), CriteriaOperator.Parse("Prehliadka = ?", oPrehliadka))
-            oSD.oSnapDataSourceDictionary.AddCollection(Nothing, oCollection) 'pretlacaet do prveho DS
+            oSD.oSnapDataSourceDictionary.AddCollection(Nothing, oCollection, 0) 'pretlacaet do prveho DS
 
             oSD.ShowPreviewReport()
             ' reportName is ByRef, so the caller gets Nothing back once the preview has been shown
@@ -339,8 +339,8 @@ Public Class uPanelGridPrehliadky
 
         ' Only a locked report is unlocked. Any other state is left unchanged and nothing is
         ' saved.
-        If oPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.ReviznaSpravaZamknuta Then
-            oPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.ReviznaSpravaOdomknuta
+        If oPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
+            oPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Otvorená
             ' The state change is committed immediately, not when an editor is saved.
             oPrehliadka.SaveAndCommit()
             Info.Vystraha("Revízna správa je sprístupnená pre editáciu !")

@@ -21,7 +21,7 @@ Public Class uPanelGridPrehliadkyV3
     Inherits uPanelGrid
 
     Public Overrides Sub SetBarBackgroundColor()
-        BarBackgroundColor = Konstanty.BackColorPrehliadka
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorPrehliadka
     End Sub
 
     Public Sub New()

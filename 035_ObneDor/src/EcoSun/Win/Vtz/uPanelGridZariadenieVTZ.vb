@@ -30,7 +30,7 @@ Public Class uPanelGridZariadenieVTZ
     End Sub
 
     Public Overrides Sub SetBarBackgroundColor()
-        MyBase.BarBackgroundColor = Konstanty.BackColorZariadenie
+        MyBase.BarBackgroundColor = EcoSun.Data.Konstanty.BackColorZariadenie
     End Sub
 
     Private Sub BarGenerujPrehliadky_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarGenerovatPrehliadky.ItemClick

@@ -45,8 +45,8 @@ Partial Public Class EditHydrantV3
     Private Sub InitProperties()
 
         ' The kind is set on the edited object before any binding or default reads it.
-        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.eHydrant
-        oPomocnyObjekt = EnumDruhVTZ.eHydrant
+        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Hydrant
+        oPomocnyObjekt = EnumDruhVTZ.Hydrant
 
         InicializujNahladObrazkaZariadenia()
 
@@ -79,10 +79,10 @@ Partial Public Class EditHydrantV3
         BindXpoLookup(BLookUpEditXnoUmiestnenie, tUmiestnenie.Fields.Popis.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tUmiestnenie)), "UmiestnenieObjekt!", New String() {tUmiestnenie.Fields.Popis.PropertyName})
 
         ' *************************************************************************************
-        BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.eHydrant)), tVtzZariadenieHydrant.Fields.Skupina.PropertyName & "!", New String() {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
+        BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Hydrant)), tVtzZariadenieHydrant.Fields.Skupina.PropertyName & "!", New String() {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
 
         ' *************************************************************************************
-        BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.eHydrant)), tVtzZariadenieHydrant.Fields.DruhMerania.PropertyName & "!", New String() {tDruhMerania.Fields.Nazov.PropertyName})
+        BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Hydrant)), tVtzZariadenieHydrant.Fields.DruhMerania.PropertyName & "!", New String() {tDruhMerania.Fields.Nazov.PropertyName})
 
         ' The "!" suffix binds the referenced object itself, so EditValue holds the entity and
         ' SetFormText can cast it directly. Hose and nozzle each get their own collection of
@@ -154,7 +154,7 @@ Partial Public Class EditHydrantV3
         If EditMod = EditMod.eNew Then
 
             ' Nastavit defaultnu skupinu.
-            Dim defaultSkupina As Object = EditUnitOfWork.FindObject(GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.eHydrant))
+            Dim defaultSkupina As Object = EditUnitOfWork.FindObject(GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Hydrant))
             ' FindObject returns the first hydrant group, or Nothing. Without one, the group stays
             ' empty.
             If defaultSkupina IsNot Nothing Then
@@ -182,7 +182,7 @@ Partial Public Class EditHydrantV3
             ' copied, and the scale falls back to years: an entry with Interval 2 and no Mierka
             ' yields every 2 years.
             Dim definiciePrehliadok As XPCollectionSun(Of tCisDefiniciePrehliadky) = _
-                New XPCollectionSun(Of tCisDefiniciePrehliadky)(EditObject.Session, CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.eHydrant))
+                New XPCollectionSun(Of tCisDefiniciePrehliadky)(EditObject.Session, CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Hydrant))
 
             For Each def As tCisDefiniciePrehliadky In definiciePrehliadok
 

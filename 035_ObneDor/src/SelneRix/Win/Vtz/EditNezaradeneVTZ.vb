@@ -54,9 +54,9 @@ Public Class EditNezaradeneVTZ
         'kvoli komptbilite s kodom ktory hlada podla EvidencneCislo([DruhVTZ] + cast)
         ' preto ak pri novem zazname nema tZariadenie DruhVTZ , hlada to cely cas.
         ' tymto sa DruhVTZ nastavi a nebude to hladat viac ako je potrebne.
-        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Nezaradene
+        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Nezaradené
 
-        oPomocnyObjekt = EnumDruhVTZ.Nezaradene
+        oPomocnyObjekt = EnumDruhVTZ.Nezaradené
 
         ' Init gets the record type and the property that holds the evidence number, before the
         ' editor is bound to that property.
@@ -67,7 +67,7 @@ Public Class EditNezaradeneVTZ
         ' Only groups of kind Nezaradene are offered. Groups of other equipment kinds can't be
         ' picked on this card.
         BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName,
-                      New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse(tSkupinaVtz.Fields.DruhVtz.PropertyName & " = ?", (EnumDruhVTZ.Nezaradene))),
+                      New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse(tSkupinaVtz.Fields.DruhVtz.PropertyName & " = ?", (EnumDruhVTZ.Nezaradené))),
                       tZariadenie.Fields.Skupina.PropertyName & "!", New String() {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
 
         BindXpoDateEdit(SubFormZariadenieVTZ1.BDateEditDatumZaradenia, tZariadenie.Fields.DatumZaradenia.PropertyName)
@@ -112,10 +112,10 @@ Public Class EditNezaradeneVTZ
         ' Measurement kinds and technical parameter kinds are limited to Nezaradene, the same way
         ' as the group lookup.
         BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName,
-             New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse(tDruhMerania.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Nezaradene)),
+             New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse(tDruhMerania.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Nezaradené)),
              tVtzZariadenieNezaradene.Fields.DruhMerania.PropertyName & "!", tDruhMerania.Fields.Nazov.PropertyName)
         BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoTechnickeParametre, tDruhTechnickehoParametra.Fields.Nazov.PropertyName,
-         New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse(tDruhTechnickehoParametra.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Nezaradene)),
+         New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse(tDruhTechnickehoParametra.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Nezaradené)),
          tVtzZariadenieNezaradene.Fields.DruhTechnickehoParametra.PropertyName & "!", tDruhTechnickehoParametra.Fields.Nazov.PropertyName)
         BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoDruhZariadenia, tDruhZariadeniaNezaradene.Fields.Popis.PropertyName,
         New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaNezaradene)), tVtzZariadenieNezaradene.Fields.DruhZariadeniaNezaradene.PropertyName & "!", tDruhZariadeniaNezaradene.Fields.Popis.PropertyName)

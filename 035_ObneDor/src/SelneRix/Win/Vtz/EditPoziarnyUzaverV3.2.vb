@@ -14,10 +14,10 @@ Partial Public Class EditPoziarnyUzaverV3
     Private Sub InitProperties()
         ' EditPoziarnyUzaverV3
         '
-        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.PozarnyUzaver
+        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Uzavery
         ' The kind is set on the record before any binding, so that controls bound afterwards see
         ' a fire-closure record.
-        oPomocnyObjekt = EnumDruhVTZ.PozarnyUzaver
+        oPomocnyObjekt = EnumDruhVTZ.Uzavery
         InicializujNahladObrazkaZariadenia()
 
         BTextEditEvidCislo.Init(EditUnitOfWork, GetType(tVtzPoziarnyUzaver), tVtzPoziarnyUzaver.Fields.EvidencneCislo.PropertyName)
@@ -44,9 +44,9 @@ Partial Public Class EditPoziarnyUzaverV3
 
 
         ' Groups and measurement kinds are limited to those defined for fire closures.
-        BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, (New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.PozarnyUzaver))), tVtzPoziarnyUzaver.Fields.Skupina.PropertyName & "!", New String() {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
+        BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, (New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Uzavery))), tVtzPoziarnyUzaver.Fields.Skupina.PropertyName & "!", New String() {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
 
-        BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, (New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.PozarnyUzaver))), tVtzPoziarnyUzaver.Fields.DruhMerania.PropertyName & "!", New String() {tDruhMerania.Fields.Nazov.PropertyName})
+        BindXpoLookup(BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, (New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Uzavery))), tVtzPoziarnyUzaver.Fields.DruhMerania.PropertyName & "!", New String() {tDruhMerania.Fields.Nazov.PropertyName})
 
         BindXpoLookup(BLookUpEditXnoDruhZariadenia, tDruhZariadeniaUzavery.Fields.Popis.PropertyName, (New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaUzavery))), tVtzPoziarnyUzaver.Fields.DruhZariadeniaUzaver.PropertyName & "!", New String() {tDruhZariadeniaUzavery.Fields.Popis.PropertyName})
 
@@ -115,7 +115,7 @@ Partial Public Class EditPoziarnyUzaverV3
         If EditMod = EditMod.eNovy Then
             ' Takes the first group whose DruhVtz is this kind. If there is none, the group stays
             ' empty.
-            zaznam = EditUnitOfWork.FindObject(GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.PozarnyUzaver))
+            zaznam = EditUnitOfWork.FindObject(GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Uzavery))
             If Not zaznam Is Nothing Then BLookUpEditXnoSkupinaDruh.EditValue = CType(zaznam, tSkupinaVtz)
 
             If Not ParentObject Is Nothing Then
@@ -136,7 +136,7 @@ Partial Public Class EditPoziarnyUzaverV3
 
             ' Creates one inspection definition per catalogue definition for this kind, copying
             ' its interval. If the catalogue has no Mierka, it defaults to a week.
-            Dim defprehliadky As New XPCollectionSun(Of tCisDefiniciePrehliadky)(CType(EditObject, tVtzPoziarnyUzaver).Session, CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.PozarnyUzaver))
+            Dim defprehliadky As New XPCollectionSun(Of tCisDefiniciePrehliadky)(CType(EditObject, tVtzPoziarnyUzaver).Session, CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Uzavery))
             For Each def As tCisDefiniciePrehliadky In defprehliadky
                 Dim ndef As New tDefiniciaPrehliadky(CType(CType(EditObject, tVtzPoziarnyUzaver).Session, UnitOfWorkSelneRix))
                 ndef.Definicia = def
