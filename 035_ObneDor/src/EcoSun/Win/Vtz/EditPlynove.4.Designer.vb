@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Vtz
 Partial Class EditPlynove
-    Inherits ObneDor.EcoSun.Win.EditZariadenieBase
+    Inherits ObneDor.EcoSun.Win.Vtz.EditZariadenieBase
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  

@@ -32,7 +32,7 @@ Partial Class EditPoziarnyUzaverV3
     ''' but are separate instances. Code meant for one of them has to use the matching field name,
     ''' because the type alone does not tell them apart.
     ''' </summary>
-    Friend WithEvents UPanelGridPrehliadky1 As ObneDor.EcoSun.Win.uPanelGridPrehliadky
+    Friend WithEvents UPanelGridPrehliadky1 As ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadky
     Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
     ''' <summary>
     ''' This is a repository item, not a control. It acts as an editor template that other editors
@@ -40,18 +40,18 @@ Partial Class EditPoziarnyUzaverV3
     ''' </summary>
     Friend WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
     Friend WithEvents LayoutControlGroup14 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridPolozkyZariadenia1 As ObneDor.EcoSun.Win.uPanelGridPolozkyZariadenia
+    Friend WithEvents UPanelGridPolozkyZariadenia1 As ObneDor.EcoSun.Win.Vtz.uPanelGridPolozkyZariadenia
     Friend WithEvents LayoutControlItem9 As ObneDor.Fw.Win.bLayoutControlItem
     ''' <summary>
     ''' The field name UPanelGridZoznamDokumetnacie1 is not spelled like its type
     ''' uPanelGridZoznamDokumentacie, so a search on one spelling will not find the other.
     ''' </summary>
-    Friend WithEvents UPanelGridZoznamDokumetnacie1 As ObneDor.EcoSun.Win.uPanelGridZoznamDokumentacie
+    Friend WithEvents UPanelGridZoznamDokumetnacie1 As ObneDor.EcoSun.Win.Vtz.uPanelGridZoznamDokumentacie
     Friend WithEvents LayoutControlGroup15 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem39 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents UPanelGridDefiniciaPrehliadok As ObneDor.EcoSun.Win.uPanelGridPrehliadky
+    Friend WithEvents UPanelGridDefiniciaPrehliadok As ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadky
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents UPanelGridPorucha As ObneDor.EcoSun.Win.uPanelGridPorucha
+    Friend WithEvents UPanelGridPorucha As ObneDor.EcoSun.Win.Vtz.uPanelGridPorucha
     Friend WithEvents LayoutControlGroup16 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem43 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlGroup4 As ObneDor.Fw.Win.bLayoutControlGroup

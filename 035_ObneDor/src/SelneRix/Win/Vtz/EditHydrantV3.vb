@@ -12,7 +12,6 @@ Namespace EcoSun.Win.Vtz
 Partial Public Class EditHydrantV3
     Inherits EditZariadenieBase
 
-    Friend WithEvents LayoutControlItemNedostatky As ObneDor.Fw.Win.bLayoutControlItem
 
 #Region "New, Load, InitProperties"
 

@@ -8,11 +8,6 @@ Namespace EcoSun.Win.Vtz
 Partial Public Class EditPoziarnyUzaver
     Inherits EditZariadenieBase
 
-    Friend WithEvents BGridLookUpEditXnoOrganizacia As ObneDor.Fw.Win.bGridLookUpEditXno
-    Friend WithEvents BGridLookUpEditXnoPrevadzka As ObneDor.Fw.Win.bGridLookUpEditXno
-    Friend WithEvents GroupPodrobnosti As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents BLookUpEditXnoUmiestnenie As ObneDor.Fw.Win.bLookUpEditXno
-    Friend WithEvents BLookUpEditXnoSkupinaDruh As ObneDor.Fw.Win.bLookUpEditXno
 
     Private Sub ZmenaPriPrevadzke(sender As Object, e As EventArgs) Handles BGridLookUpEditXnoPrevadzka.EditValueChanged
         ' The location is filtered by both organisation and site before the title is rebuilt.

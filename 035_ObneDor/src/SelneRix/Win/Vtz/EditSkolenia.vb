@@ -20,19 +20,6 @@ Partial Public Class EditSkolenia
 
     Inherits Fw.Win._frmEditDetail
 
-    Friend WithEvents DurationEditPripomienka As DevExpress.XtraScheduler.UI.DurationEdit
-    Friend WithEvents LayoutControlItem25 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents EmptySpaceItem7 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BMemoEditPopisSchodzky As ObneDor.Fw.Win.bMemoEdit
-    Friend WithEvents LayoutControlItem26 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents EmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BGridLookUpEditXnoPrevadzka As ObneDor.Fw.Win.bGridLookUpEditXno
-    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents LayoutControlItem29 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutControlItemPrevadzka As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLookUpEditXnoDruhSkolenia As ObneDor.Fw.Win.bLookUpEditXno
-    Friend WithEvents LayoutControlItem30 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutControlItem39 As ObneDor.Fw.Win.bLayoutControlItem
 
     Protected ReadOnly Property Appointments() As DevExpress.XtraScheduler.AppointmentStorage
         Get
@@ -79,7 +66,6 @@ Partial Public Class EditSkolenia
 
 #Region "Event-y pre formular"
 
-    Private openRecurrenceForm As Boolean = False
 
     Private Sub EditSkolenia_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Bindings are set up only at run time, not in the designer.
