@@ -63,7 +63,7 @@ Public Class EditCisKategoriaReviznejSpravy
 
             ' The device type can be edited only for electrical equipment. Without a helper
             ' object, this code leaves the editor's enabled state as designed.
-            If DirectCast(EditObject, tCisKategoriaReviznejSpravy).DruhVtz = EnumDruhVTZ.ElektrickeZariadenia Then
+            If DirectCast(EditObject, tCisKategoriaReviznejSpravy).DruhVtz = EnumDruhVTZ.Elektrické Then
                 BEnumGridLookUpEditTypElektrickehoZariadenia.Enabled = True
             Else
                 BEnumGridLookUpEditTypElektrickehoZariadenia.Enabled = False
@@ -77,7 +77,7 @@ Public Class EditCisKategoriaReviznejSpravy
                 BEnumGridLookUpEditDruhVTZ.Enabled = False
             End If
 
-            If DirectCast(EditObject, tCisKategoriaReviznejSpravy).DruhVtz = EnumDruhVTZ.ElektrickeZariadenia Then
+            If DirectCast(EditObject, tCisKategoriaReviznejSpravy).DruhVtz = EnumDruhVTZ.Elektrické Then
                 BEnumGridLookUpEditTypElektrickehoZariadenia.Enabled = True
             Else
                 BEnumGridLookUpEditTypElektrickehoZariadenia.Enabled = False

@@ -159,7 +159,7 @@ Public Class EditDruhMerania
             ' The type is preset only for electrical equipment. Only a measurement or an
             ' electrical device supplies typElektrickeho, so for other sources it stays 0 and the
             ' type field stays free.
-            If druhVTZ = EnumDruhVTZ.ElektrickeZariadenie AndAlso MaHodnotu(typElektrickeho) AndAlso Not typElektrickeho = 0 Then
+            If druhVTZ = EnumDruhVTZ.Elektrické AndAlso MaHodnotu(typElektrickeho) AndAlso Not typElektrickeho = 0 Then
                 EditObjectDruhMerania.TypZariadeniaElektricke = typElektrickeho
                 Me.BEnumGridLookUpEditTypElektrickehoZariadenia.Enabled = False
             End If

@@ -139,7 +139,7 @@ Public Class EditDruhTechnickehoParametra
             Me.BImageComboBoxEditDruhZariadenia.Enabled = False 'ked pomDruhVtz nerobime selected Item tak pri nahodnom nacitani databazy to robi problem
             ' A type is only read from a parameter or an electrical device, so for other kinds it
             ' stays unset and editable.
-            If pomDruhVtz = Data.EnumDruhVTZ.ELEKTRICKE_ZARIADENIE Then
+            If pomDruhVtz = Data.EnumDruhVTZ.Elektrické Then
                 'teraz ten typ
                 If Fw.Data.DataSpolFun.MaHodnotu(pomTypZariadeniaElektricke) AndAlso Not pomTypZariadeniaElektricke = Data.EnumTypCiselnika.UNDEFINED Then
                     Me.EditObjectDruhTechnickehoParametra.TypZariadeniaElektricke = pomTypZariadeniaElektricke

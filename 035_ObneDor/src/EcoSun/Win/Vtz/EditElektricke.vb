@@ -50,8 +50,8 @@ Partial Public Class EditElektricke
     Private Sub InitProperties()
 
         'Nastavim aby sa mi zobrazili len zariadenia elektricke
-        EditObjectZariadenie.DruhVtz = EnumDruhVTZ.ZariadenieElektricke
-        Me.oPomocnyObjekt = EnumDruhVTZ.ZariadenieElektricke
+        EditObjectZariadenie.DruhVtz = EnumDruhVTZ.Elektrické
+        Me.oPomocnyObjekt = EnumDruhVTZ.Elektrické
 
 
         ' Init gets the base type tZariadenie, while the property name comes from the electrical

@@ -47,8 +47,8 @@ Public Class EditNezaradeneVTZV3
 
         ' The kind is forced to tnNezaradene. The group, measurement and parameter lookups below
         ' filter on this same kind.
-        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.tnNezaradene
-        oPomocnyObjekt = EnumDruhVTZ.tnNezaradene
+        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Nezaradené
+        oPomocnyObjekt = EnumDruhVTZ.Nezaradené
         InicializujNahladObrazkaZariadenia()
 
 
@@ -64,7 +64,7 @@ Public Class EditNezaradeneVTZV3
         Me.BindSearchLookUpEditLinq(SubFormZariadenieVTZ1.BTextEditVyrobca, "Nazov", New QueryHelper(Me.GetQuery(Of tOrganizacia)(), Nothing, "New(Oid)", "", ""), "CisVyrobca!", SpolFunES.GetStlpceOrganizacia(AplikaciaData), 750, 0)
         Me.BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditVyrobneCislo, "SerioveCislo")
 
-        Me.BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, "SkupinaKod", New XPCollectionSun(Me.EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.tnNezaradene)), "Skupina!", New String() {"SkupinaKod", "SkupinaNazov"})
+        Me.BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, "SkupinaKod", New XPCollectionSun(Me.EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Nezaradené)), "Skupina!", New String() {"SkupinaKod", "SkupinaNazov"})
 
         Me.BindXpoDateEdit(SubFormZariadenieVTZ1.BDateEditDatumZaradenia, "DatumZaradenia")
 
@@ -93,8 +93,8 @@ Public Class EditNezaradeneVTZV3
         Dim subFormPod As subFormPodrobnostiV3 = panelTechnickeParametre.SubFormPodrobnosti1
         Me.BindXpoTextEdit(subFormPod.BTextEditTypoveOznacenie, "TypoveOznacenie")
         Me.BindXpoTextEdit(subFormPod.BTextEditPopisZariadenia, "Popis")
-        Me.BindXpoLookup(subFormPod.BLookUpEditXnoDruhMerania, "Nazov", New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.tnNezaradene)), "DruhMerania!", New String() {"Nazov"})
-        Me.BindXpoLookup(subFormPod.BLookUpEditXnoTechnickeParametre, "Nazov", New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.tnNezaradene)), "DruhTechnickehoParametra!", New String() {"Nazov"})
+        Me.BindXpoLookup(subFormPod.BLookUpEditXnoDruhMerania, "Nazov", New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Nezaradené)), "DruhMerania!", New String() {"Nazov"})
+        Me.BindXpoLookup(subFormPod.BLookUpEditXnoTechnickeParametre, "Nazov", New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Nezaradené)), "DruhTechnickehoParametra!", New String() {"Nazov"})
         Me.BindXpoLookup(subFormPod.BLookUpEditXnoDruhZariadenia, "Popis", New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhZariadeniaNezaradene)), "DruhZariadeniaNezaradene!", New String() {"Popis"})
         Me.BindXpoTextEdit(subFormPod.BTextEditOsvedcenie, "Osvedcenie")
 

@@ -12,10 +12,10 @@ Partial Public Class EditPlynove
 
         ' The record kind is set before any binding, so the bound controls and the gas-only lookup
         ' filters below match the record's kind.
-        CType(EditObject, EcoSun.Data.tZariadenie).DruhVtz = EcoSun.Data.EnumDruhVTZ.VtzPlynove
+        CType(EditObject, EcoSun.Data.tZariadenie).DruhVtz = EcoSun.Data.EnumDruhVTZ.Plynové
         ' The helper object carries the same gas kind, so it cannot disagree with the record's
         ' DruhVtz.
-        oPomocnyObjekt = EcoSun.Data.EnumDruhVTZ.VtzPlynove
+        oPomocnyObjekt = EcoSun.Data.EnumDruhVTZ.Plynové
 
         ' The evidence-number editor is initialised with the unit of work, type and property
         ' before it is bound on the next line.
@@ -46,10 +46,10 @@ Partial Public Class EditPlynove
 
         ' Only measurement kinds whose DruhVtz is gas are listed; the empty sort array leaves the
         ' list unsorted.
-        BindXpoLookup(BLookUpEditXnoDruhMerania, EcoSun.Data.tDruhMerania.Fields.Nazov.PropertyName, New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(EcoSun.Data.tDruhMerania), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", EcoSun.Data.EnumDruhVTZ.VtzPlynove), New DevExpress.Xpo.SortProperty() {}), CType(EcoSun.Data.tVtzZariadeniePlynove.Fields.DruhMerania, DevExpress.Data.Filtering.OperandProperty).PropertyName + "!", New String() {EcoSun.Data.tDruhMerania.Fields.Nazov.PropertyName})
+        BindXpoLookup(BLookUpEditXnoDruhMerania, EcoSun.Data.tDruhMerania.Fields.Nazov.PropertyName, New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(EcoSun.Data.tDruhMerania), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", EcoSun.Data.EnumDruhVTZ.Plynové), New DevExpress.Xpo.SortProperty() {}), CType(EcoSun.Data.tVtzZariadeniePlynove.Fields.DruhMerania, DevExpress.Data.Filtering.OperandProperty).PropertyName + "!", New String() {EcoSun.Data.tDruhMerania.Fields.Nazov.PropertyName})
         ' Groups are filtered to the gas kind like the measurement kinds; the code and name are
         ' plain strings, so renaming those properties is not caught at compile time.
-        BindXpoLookup(BLookUpEditXnoSkupinaDruh, "SkupinaKod", New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(EcoSun.Data.tSkupinaVTZ), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", EcoSun.Data.EnumDruhVTZ.VtzPlynove), New DevExpress.Xpo.SortProperty() {}), "Skupina!", New String() {"SkupinaKod", "SkupinaNazov"})
+        BindXpoLookup(BLookUpEditXnoSkupinaDruh, "SkupinaKod", New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(EcoSun.Data.tSkupinaVTZ), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", EcoSun.Data.EnumDruhVTZ.Plynové), New DevExpress.Xpo.SortProperty() {}), "Skupina!", New String() {"SkupinaKod", "SkupinaNazov"})
         BindXpoLookup(BLookUpEditXnoZariadenieElektricke, EcoSun.Data.tVtzZariadenieElektricke.Fields.Popis.PropertyName, New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(EcoSun.Data.tVtzZariadenieElektricke)), "ZariadenieElektricke!", New String() {EcoSun.Data.tVtzZariadenieElektricke.Fields.Popis.PropertyName, EcoSun.Data.tVtzZariadenieElektricke.Fields.SerioveCislo.PropertyName})
         BindXpoLookup(BLookUpEditXnoZodpovedny, Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName, New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(Fw.Data.tUzivatel)), CType(EcoSun.Data.tVtzZariadeniePlynove.Fields.Technik, DevExpress.Data.Filtering.OperandProperty).PropertyName + "!", New String() {Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName, Fw.Data.tUzivatel.Fields.Priezvisko.PropertyName, Fw.Data.tUzivatel.Fields.Meno.PropertyName})
 

@@ -37,8 +37,8 @@ Public Class EditPlynoveVTZ
     Private Sub InitProperties()
         ' The kind is set before the bindings; the filtered lookups below use the same EnumDruhVTZ
         ' value.
-        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Plynove_zariadenie
-        oPomocnyObjekt = EnumDruhVTZ.Plynove_zariadenie
+        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Plynové
+        oPomocnyObjekt = EnumDruhVTZ.Plynové
 
         SubFormZariadenieVTZ1.BTextEditEANEvidencneCislo.Init(EditUnitOfWork, GetType(tZariadenie), tZariadenie.Fields.EvidencneCislo.PropertyName)
         BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditEANEvidencneCislo, tZariadenie.Fields.EvidencneCislo.PropertyName)
@@ -47,7 +47,7 @@ Public Class EditPlynoveVTZ
         ' Only groups of gas equipment are offered. The trailing ! in the field name binds the
         ' edit to the referenced object.
         BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, "SkupinaKod", _
-                      New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse(tSkupinaVtz.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Plynove_zariadenie)), _
+                      New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse(tSkupinaVtz.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Plynové)), _
                        tZariadenie.Fields.Skupina.FieldName & "!", "SkupinaKod", "SkupinaNazov")
         BindXpoDateEdit(SubFormZariadenieVTZ1.BDateEditDatumZaradenia, tZariadenie.Fields.DatumZaradenia.PropertyName)
 
@@ -83,9 +83,9 @@ Public Class EditPlynoveVTZ
         BindXpoTextEdit(SubFormPodrobnosti1.BTextEditPopisZariadenia, tZariadenie.Fields.Popis.PropertyName)
         ' Measurement kinds and technical parameter kinds are limited to gas equipment, like the
         ' group list.
-        BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse(tDruhMerania.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Plynove_zariadenie)), _
+        BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse(tDruhMerania.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Plynové)), _
                       tZariadenie.Fields.DruhMerania.FieldName + "!", tDruhMerania.Fields.Nazov.PropertyName)
-        BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoTechnickeParametre, tDruhTechnickehoParametra.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse(tDruhTechnickehoParametra.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Plynove_zariadenie)), _
+        BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoTechnickeParametre, tDruhTechnickehoParametra.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse(tDruhTechnickehoParametra.Fields.DruhVtz.PropertyName & " = ?", EnumDruhVTZ.Plynové)), _
                       tZariadenie.Fields.DruhTechnickehoParametra.FieldName + "!", tDruhTechnickehoParametra.Fields.Nazov.PropertyName)
         BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoDruhZariadenia, tDruhZariadeniaPlynove.Fields.Popis.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaPlynove)), _
                       tVtzZariadeniePlynove.Fields.DruhZariadeniaPlynove.FieldName & "!", tDruhZariadeniaPlynove.Fields.Popis.PropertyName)

@@ -44,9 +44,9 @@ Public Class EditPlynoveVTZV3
     Private Sub InitProperties()
         ' The gas kind is set before any binding. The group, measurement and parameter lookups
         ' below filter on this same kind.
-        CType(EditObject, tZariadenie).DruhVtz = Data.EnumDruhVtz.PlynoveZariadenia
+        CType(EditObject, tZariadenie).DruhVtz = Data.EnumDruhVtz.Plynové
 
-        oPomocnyObjekt = EnumDruhVtz.PlynoveZariadenia
+        oPomocnyObjekt = EnumDruhVtz.Plynové
 
         Me.InicializujNahladObrazkaZariadenia()
 
@@ -65,7 +65,7 @@ Public Class EditPlynoveVTZV3
         BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditVyrobneCislo, "SerioveCislo")
 
         ' Only groups of the gas kind are offered, showing code and name.
-        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, "SkupinaKod", New XPCollectionSun(EditUnitOfWork, GetType(Data.tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", Data.EnumDruhVtz.PlynoveZariadenia)), "Skupina!", _
+        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, "SkupinaKod", New XPCollectionSun(EditUnitOfWork, GetType(Data.tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", Data.EnumDruhVtz.Plynové)), "Skupina!", _
                    New String() {"SkupinaKod", "SkupinaNazov"})
 
 
@@ -113,10 +113,10 @@ Public Class EditPlynoveVTZV3
         BindXpoTextEdit(podFrm.BTextEditTypoveOznacenie, "TypoveOznacenie")
         BindXpoTextEdit(podFrm.BTextEditPopisZariadenia, "Popis")
         BindXpoLookup(podFrm.BLookUpEditXnoDruhMerania, "Nazov", _
-      New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.PlynoveZariadenia)), "DruhMerania!", _
+      New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Plynové)), "DruhMerania!", _
       New String() {"Nazov"})
         BindXpoLookup(podFrm.BLookUpEditXnoTechnickeParametre, "Nazov", _
-              New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.PlynoveZariadenia)), "DruhTechnickehoParametra!", _
+              New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Plynové)), "DruhTechnickehoParametra!", _
       New String() {"Nazov"})
 
         BindXpoLookup(podFrm.BLookUpEditXnoDruhZariadenia, "Popis", _
@@ -425,7 +425,7 @@ Public Class EditPlynoveVTZV3
 
             ' Shows the connected-devices tab for every kind except electrical devices. The
             ' electrical-kind field shows only for that kind.
-            If CType(EditObjectZariadenie, tZariadenie).DruhVtz = Data.EnumDruhVtz.ElektrickeZariadenia Then
+            If CType(EditObjectZariadenie, tZariadenie).DruhVtz = Data.EnumDruhVtz.Elektrické Then
                 Me.BXtraTabPagePripojeneZariadenia.Visibility = False
                 SubFormZariadenieVTZ1.LayoutControlItemDruhElektrickehoZariadenia.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             Else

@@ -150,7 +150,7 @@ Public Class EditSablonaReviznejSpravy
         lciDruhMerania.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
         Select Case DruhVTZ
 
-            Case EnumDruhVTZ.Drahy
+            Case EnumDruhVTZ.Dráha
                 BindXpoLookup(BLookUpEditXnoDruhZariadenia, "Popis",
                               New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaDraha)), "DruhZariadenia!", "Popis")
             Case EnumDruhVTZ.Elektrické
@@ -240,7 +240,7 @@ Public Class EditSablonaReviznejSpravy
             BLayoutControlItemDruhPrehliadky.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             Entita = GetType(tPrehliadka)
             Select Case PomDruhVTZ
-                Case EnumDruhVTZ.Drahy
+                Case EnumDruhVTZ.Dráha
                     MergeFields = "MergeFields_PrehliadkaDraha"
                 Case EnumDruhVTZ.Elektrické
                     MergeFields = "MergeFields_PrehliadkaElektricke"
@@ -303,7 +303,7 @@ Public Class EditSablonaReviznejSpravy
             ' A DruhVtz not listed here leaves MergeFields empty and Entita Nothing when the
             ' template lookup is set.
             Select Case PomDruhVTZ
-                Case EnumDruhVTZ.Drahy
+                Case EnumDruhVTZ.Dráha
                     MergeFields = "MergeFields_ZariadenieDraha"
                     Entita = GetType(tVtzZariadenieDraha)
                 Case EnumDruhVTZ.Elektrické

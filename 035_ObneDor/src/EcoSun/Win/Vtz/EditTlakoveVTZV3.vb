@@ -55,8 +55,8 @@ Public Class EditTlakoveVTZV3
     Private Sub InitProperties()
         ' The device kind must be PressureEquipment before the lookups below are bound, because
         ' their collections filter on DruhVtz = PressureEquipment.
-        DirectCast(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.PressureEquipment
-        oPomocnyObjekt = EnumDruhVTZ.PressureEquipment
+        DirectCast(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Tlakové
+        oPomocnyObjekt = EnumDruhVTZ.Tlakové
 
         InicializujNahladObrazkaZariadenia()
 
@@ -70,7 +70,7 @@ Public Class EditTlakoveVTZV3
         BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditVyrobneCislo, NameOf(tVtzZariadenieTlakove.SerioveCislo))
 
         ' Only groups of the pressure-equipment kind are offered.
-        Dim col As New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), DevExpress.Data.Filtering.CriteriaOperator.Parse(NameOf(tSkupinaVtzBase.DruhVtz) & " = ?", EnumDruhVTZ.PressureEquipment))
+        Dim col As New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), DevExpress.Data.Filtering.CriteriaOperator.Parse(NameOf(tSkupinaVtzBase.DruhVtz) & " = ?", EnumDruhVTZ.Tlakové))
         BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, NameOf(tSkupinaVtzBase.SkupinaKod), col, NameOf(tVtzZariadenieTlakove.Skupina) & "!", {NameOf(tSkupinaVtzBase.SkupinaKod), NameOf(tSkupinaVtzBase.SkupinaNazov)})
         BindXpoDateEdit(SubFormZariadenieVTZ1.BDateEditDatumZaradenia, NameOf(tVtzZariadenieTlakove.DatumZaradenia))
 
@@ -115,10 +115,10 @@ Public Class EditTlakoveVTZV3
             BindXpoTextEdit(.BTextEditTypoveOznacenie, NameOf(tVtzZariadenieTlakove.TypoveOznacenie))
             BindXpoTextEdit(.BTextEditPopisZariadenia, NameOf(tVtzZariadenieTlakove.Popis))
 
-            Dim col As New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), DevExpress.Data.Filtering.CriteriaOperator.Parse(NameOf(tDruhZariadeniaBaseVtz.DruhVtz) & " = ?", EnumDruhVTZ.PressureEquipment))
+            Dim col As New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), DevExpress.Data.Filtering.CriteriaOperator.Parse(NameOf(tDruhZariadeniaBaseVtz.DruhVtz) & " = ?", EnumDruhVTZ.Tlakové))
             BindXpoLookup(.BLookUpEditXnoDruhMerania, NameOf(tDruhMeraniaBase.Nazov), col, NameOf(tPrenosneZariadenie.DruhMerania) & "!", {NameOf(tDruhMeraniaBase.Nazov)})
 
-            Dim col2 As New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), DevExpress.Data.Filtering.CriteriaOperator.Parse(NameOf(tDruhZariadeniaBaseVtz.DruhVtz) & " = ?", EnumDruhVTZ.PressureEquipment))
+            Dim col2 As New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), DevExpress.Data.Filtering.CriteriaOperator.Parse(NameOf(tDruhZariadeniaBaseVtz.DruhVtz) & " = ?", EnumDruhVTZ.Tlakové))
             BindXpoLookup(.BLookUpEditXnoTechnickeParametre, NameOf(tDruhTechnickehoParametraBase.Nazov), col2, NameOf(tPrenosneZariadenie.DruhTechnickehoParametra) & "!", {NameOf(tDruhTechnickehoParametraBase.Nazov)})
 
             BindXpoLookup(.BLookUpEditXnoDruhZariadenia, NameOf(tDruhZariadeniaTlakoveBase.Popis), New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaTlakove)), NameOf(tVtzZariadenieTlakove.DruhZariadeniaTlakove) & "!", {NameOf(tDruhZariadeniaTlakoveBase.Popis)})

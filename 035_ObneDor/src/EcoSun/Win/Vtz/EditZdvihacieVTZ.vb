@@ -65,9 +65,9 @@ Public Class EditZdvihacieVTZ
 #Region "Inicializacia properties"
     Private Sub InitProperties()
         'Nastavenie TypuVtz pre objekt EditObject
-        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.ZariadenieZdvihacie
+        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Zdvíhacie
         ' Nastavenie druhu VTZ EnumDruhVTZ
-        oPomocnyObjekt = EnumDruhVTZ.ZariadenieZdvihacie
+        oPomocnyObjekt = EnumDruhVTZ.Zdvíhacie
 
         'Vseobecne udaje
         SubFormZariadenieVTZ1.BTextEditEANEvidencneCislo.Init(EditUnitOfWork, GetType(tZariadenie), "EvidencneCislo")
@@ -77,7 +77,7 @@ Public Class EditZdvihacieVTZ
         SubFormZariadenieVTZ1.BImageComboBoxEditTypZdvihaciehoZariadenia.SetParams(Me, "TypZariadeniaZdvihacie", GetType(EnumTypZdvihaciehoZariadenia), False)
         ' Only groups of lifting equipment are offered. The measurement kind and technical
         ' parameter lookups in InitPodrobnosti use the same filter.
-        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, "SkupinaKod", New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.ZariadenieZdvihacie)), "Skupina!", "SkupinaKod", "SkupinaNazov")
+        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, "SkupinaKod", New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Zdvíhacie)), "Skupina!", "SkupinaKod", "SkupinaNazov")
         BindXpoDateEdit(SubFormZariadenieVTZ1.BDateEditDatumZaradenia, "DatumZaradenia")
         ' GRID LOOKUP EDIT Organizacia
         BindXpoGridLookup(SubFormZariadenieVTZ1.BGridLookUpEditXnoOrganizacia, "Nazov", New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOrganizacia)), "Organizacia!", {"Nazov", tOrganizacia.Fields.PostovaAdresa.CelaAdresa.PropertyName}, 0)
@@ -122,9 +122,9 @@ Public Class EditZdvihacieVTZ
         ' Popis zariadenia
         BindXpoTextEdit(SubFormPodrobnosti1.BTextEditPopisZariadenia, "Popis")
         ' Druh merania
-        BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoDruhMerania, "Nazov", New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.ZariadenieZdvihacie)), "DruhMerania!", "Nazov")
+        BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoDruhMerania, "Nazov", New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Zdvíhacie)), "DruhMerania!", "Nazov")
         ' Technicke parametre
-        BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoTechnickeParametre, "Nazov", New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.ZariadenieZdvihacie)), "DruhTechnickehoParametra!", "Nazov")
+        BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoTechnickeParametre, "Nazov", New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Zdvíhacie)), "DruhTechnickehoParametra!", "Nazov")
         ' Druh zariadenia
         BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoDruhZariadenia, "Popis", New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaZdvihacie)), "DruhZariadeniaZdvihacie!", "Popis")
         ' Oznacenie skutocneho osvedcenia
@@ -375,7 +375,7 @@ Public Class EditZdvihacieVTZ
             End If
 
             'Vykreslenie časti pre zariadenia druhu zdvíhacie
-            If CType(EditObjectZariadenie, tZariadenie).DruhVtz = EnumDruhVTZ.ElektricZariadenie Then
+            If CType(EditObjectZariadenie, tZariadenie).DruhVtz = EnumDruhVTZ.Elektrické Then
                 LayoutControlGroupPripojeneZariadenia.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                 SubFormZariadenieVTZ1.LayoutControlItemDruhElektrickehoZariadenia.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             Else

@@ -26,7 +26,7 @@ Namespace EcoSun.Win.Vtz
                 lKapitoly = PripravReviznuSpravu.AppendListParagraphKapitola(lKapitoly, "Merania", 0)
                 lKapitoly = PripravReviznuSpravu.AppendNewLine(lKapitoly)
 
-                If lAktualneZariadenie.DruhVtz = EnumDruhVTZ.Elektrické_zariadenie Then
+                If lAktualneZariadenie.DruhVtz = EnumDruhVTZ.Elektrické Then
                     ' This cast runs only when DruhVtz says the device is electric. A tZariadenie
                     ' of another runtime type would throw InvalidCastException here.
                     lVtzElektrickeZariadenie = lAktualneZariadenie

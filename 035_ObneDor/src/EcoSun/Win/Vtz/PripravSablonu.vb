@@ -105,14 +105,14 @@ Namespace EcoSun.Win.Vtz
                                 holdNazovDruhZariadenia = lAktualnaPrehliadka.ZariadenieDraha.DruhZariadeniaDraha.Popis
                             End If
 
-                        Case EnumDruhVTZ.ElektrZar
+                        Case EnumDruhVTZ.Elektrické
                             If lAktualnaPrehliadka.ZariadenieElektricke.TypZariadeniaElektricke <> 0 Then
                                 ' Set only for electric equipment. For every other kind it stays
                                 ' 0, so the electric scoring never adds a point.
                                 holdEnumTypCiselnika = lAktualnaPrehliadka.ZariadenieElektricke.TypZariadeniaElektricke
                             End If
 
-                        Case EnumDruhVTZ.HydrZar
+                        Case EnumDruhVTZ.Hydrant
                             If lAktualnaPrehliadka.ZariadenieHydrant.DruhZariadeniaHydrant IsNot Nothing Then
                                 holdNazovDruhZariadenia = lAktualnaPrehliadka.ZariadenieHydrant.DruhZariadeniaHydrant.Popis
                             End If
@@ -127,12 +127,12 @@ Namespace EcoSun.Win.Vtz
                                 holdNazovDruhZariadenia = lAktualnaPrehliadka.ZariadeniePHP.DruhZariadeniaPhp.Popis
                             End If
 
-                        Case EnumDruhVTZ.Plyn
+                        Case EnumDruhVTZ.Plynové
                             If lAktualnaPrehliadka.ZariadeniePlynove.DruhZariadeniaPlynove IsNot Nothing Then
                                 holdNazovDruhZariadenia = lAktualnaPrehliadka.ZariadeniePlynove.DruhZariadeniaPlynove.Popis
                             End If
 
-                        Case EnumDruhVTZ.Tlak
+                        Case EnumDruhVTZ.Tlakové
                             If lAktualnaPrehliadka.ZariadenieTlakove.DruhZariadeniaTlakove IsNot Nothing Then
                                 holdNazovDruhZariadenia = lAktualnaPrehliadka.ZariadenieTlakove.DruhZariadeniaTlakove.Popis
                             End If
@@ -142,7 +142,7 @@ Namespace EcoSun.Win.Vtz
                                 holdNazovDruhZariadenia = lAktualnaPrehliadka.PoziarnyUzaver.DruhZariadeniaUzaver.Popis
                             End If
 
-                        Case EnumDruhVTZ.Zdvih
+                        Case EnumDruhVTZ.Zdvíhacie
                             If lAktualnaPrehliadka.ZariadenieZdvihacie.DruhZariadeniaZdvihacie IsNot Nothing Then
                                 holdNazovDruhZariadenia = lAktualnaPrehliadka.ZariadenieZdvihacie.DruhZariadeniaZdvihacie.Popis
                             End If
@@ -164,7 +164,7 @@ Namespace EcoSun.Win.Vtz
                 ' Electric equipment with a measurement kind must match type and measurement
                 ' exactly. All other equipment matches on the kind description, with a missing
                 ' kind on the template acting as a wildcard.
-                If lAktualnaPrehliadka.Zariadenie.DruhVtz = EnumDruhVTZ.ElektrZar AndAlso lAktualnaPrehliadka.ZariadenieElektricke.DruhMerania IsNot Nothing Then
+                If lAktualnaPrehliadka.Zariadenie.DruhVtz = EnumDruhVTZ.Elektrické AndAlso lAktualnaPrehliadka.ZariadenieElektricke.DruhMerania IsNot Nothing Then
 
                     VyberFiltraElektrickeSrs = DirectCast((From srs In SablonyReviznejSpravyListOrderedByPriorita _
                                     Where srs.GenerovanieSablony = 0 _
@@ -209,7 +209,7 @@ Namespace EcoSun.Win.Vtz
                             pocetNajdenychDievok += 1
                         End If
 
-                        If lAktualnaPrehliadka.Zariadenie.DruhVtz = EnumDruhVTZ.ElektrZar Then
+                        If lAktualnaPrehliadka.Zariadenie.DruhVtz = EnumDruhVTZ.Elektrické Then
                             If holdEnumTypCiselnika <> 0 Then
                                 If sablona.TypZariadeniaElektricke > 0 Then
                                     pocetNajdenychDievok += 1
@@ -674,7 +674,7 @@ Namespace EcoSun.Win.Vtz
             If typsablony = enumCastReviznejSpravy.TechParametre Then
 
                 ' Parametre elektrických zariadení, tlakových zariadení, rozvodu plynu, zdvihacích zariadení
-                If lAktualnaPrehliadka.DruhVtz = EnumDruhVTZ.ElektrZar Then
+                If lAktualnaPrehliadka.DruhVtz = EnumDruhVTZ.Elektrické Then
 
                     If lAktualneZariadenie.DruhZariadenia IsNot Nothing AndAlso lAktualneZariadenie.DruhZariadenia.SablonaTechParam IsNot Nothing Then
                         templatePath = lAktualneZariadenie.DruhZariadenia.SablonaTechParam
@@ -683,7 +683,7 @@ Namespace EcoSun.Win.Vtz
                     ' or its file is missing.
                     templateFileName = elektrickeNazov
 
-                ElseIf lAktualnaPrehliadka.DruhVtz = EnumDruhVTZ.Plyn Then
+                ElseIf lAktualnaPrehliadka.DruhVtz = EnumDruhVTZ.Plynové Then
 
                     ' DirectCast requires the equipment to be the matching subclass for its
                     ' DruhVtz, otherwise an InvalidCastException is thrown.
@@ -693,7 +693,7 @@ Namespace EcoSun.Win.Vtz
                     End If
                     templateFileName = plynoveNazov
 
-                ElseIf lAktualnaPrehliadka.DruhVtz = EnumDruhVTZ.Tlak Then
+                ElseIf lAktualnaPrehliadka.DruhVtz = EnumDruhVTZ.Tlakové Then
 
                     Dim lAktualneTlakoveZariadenie As tVtzZariadenieTlakove = DirectCast(lAktualneZariadenie, tVtzZariadenieTlakove)
                     If lAktualneTlakoveZariadenie.DruhZariadeniaTlakove IsNot Nothing AndAlso lAktualneTlakoveZariadenie.DruhZariadeniaTlakove.SablonaTechParam IsNot Nothing Then
@@ -701,7 +701,7 @@ Namespace EcoSun.Win.Vtz
                     End If
                     templateFileName = tlakoveNazov
 
-                ElseIf lAktualnaPrehliadka.DruhVtz = EnumDruhVTZ.Zdvih Then
+                ElseIf lAktualnaPrehliadka.DruhVtz = EnumDruhVTZ.Zdvíhacie Then
 
                     Dim lAktualneZdvihacieZariadenie As tVtzZariadenieZdvihacie = DirectCast(lAktualneZariadenie, tVtzZariadenieZdvihacie)
                     If lAktualneZdvihacieZariadenie.DruhZariadeniaZdvihacie IsNot Nothing AndAlso lAktualneZdvihacieZariadenie.DruhZariadeniaZdvihacie.SablonaTechParam IsNot Nothing Then
@@ -779,16 +779,16 @@ Namespace EcoSun.Win.Vtz
 
             Select Case lAktualnaPrehliadka.DruhVtz
 
-                Case EnumDruhVTZ.ElektrZar
+                Case EnumDruhVTZ.Elektrické
                     holdAkyDruhVTZ = "Elektricke"
 
-                Case EnumDruhVTZ.Plyn
+                Case EnumDruhVTZ.Plynové
                     holdAkyDruhVTZ = "Plynove"
 
-                Case EnumDruhVTZ.Tlak
+                Case EnumDruhVTZ.Tlakové
                     holdAkyDruhVTZ = "Tlakove"
 
-                Case EnumDruhVTZ.Zdvih
+                Case EnumDruhVTZ.Zdvíhacie
                     holdAkyDruhVTZ = "Zdvihacie"
 
             End Select

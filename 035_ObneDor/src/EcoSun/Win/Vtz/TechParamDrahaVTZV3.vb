@@ -29,8 +29,8 @@ Public Class TechParamDrahaVTZV3
 
         Dim lUow = CType(lParentPanel.Uow, UnitOfWorkEcoSun)
         ' The lists hold only rows whose DruhVtz equals this panel's device kind.
-        SpolFun.BindXpoLookup(BLookUpEditXnoDruhMerania, "Nazov", New XPCollectionSun(lUow, GetType(tDruhMerania), CriteriaOperator.Parse($"DruhVtz={CInt(EnumDruhVTZ.TechnickeParametreDraha)}")), "DruhMerania!", New String() {"Nazov"})
-        SpolFun.BindXpoLookup(BLookUpEditXnoTechnickeParametre, "Nazov", New XPCollectionSun(lUow, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse($"DruhVtz={CInt(EnumDruhVTZ.TechnickeParametreDraha)}")), "DruhTechnickehoParametra!", New String() {"Nazov"})
+        SpolFun.BindXpoLookup(BLookUpEditXnoDruhMerania, "Nazov", New XPCollectionSun(lUow, GetType(tDruhMerania), CriteriaOperator.Parse($"DruhVtz={CInt(EnumDruhVTZ.Dráha)}")), "DruhMerania!", New String() {"Nazov"})
+        SpolFun.BindXpoLookup(BLookUpEditXnoTechnickeParametre, "Nazov", New XPCollectionSun(lUow, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse($"DruhVtz={CInt(EnumDruhVTZ.Dráha)}")), "DruhTechnickehoParametra!", New String() {"Nazov"})
         SpolFun.BindXpoLookup(BLookUpEditXnoDruhZariadenia, "Popis", New XPCollectionSun(lUow, GetType(tDruhZariadeniaDraha)), "DruhZariadeniaDraha!", New String() {"Popis"})
 
         Me.BLookUpEditXnoDruhMerania.Properties.ValueMember = "Oid"

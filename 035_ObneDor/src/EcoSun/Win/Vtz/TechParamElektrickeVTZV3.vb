@@ -41,14 +41,14 @@ Public Class TechParamElektrickeVTZV3
         ObneDor.Fw.Win.SpolFun.BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoDruhMerania, "Nazov",
                                              New XPCollectionSun(uow,
                                                                  GetType(Data.tDruhMerania),
-                                                                 DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Elektricke_zariadenie_VTZ3)),
+                                                                 DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Elektrické)),
                                              "DruhMerania!", {"Nazov"},
                                              Nothing, 0)
 
         ObneDor.Fw.Win.SpolFun.BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoTechnickeParametre, "Nazov",
                                              New XPCollectionSun(uow,
                                                                  GetType(Data.tDruhTechnickehoParametra),
-                                                                 DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Elektricke_zariadenie_VTZ3)),
+                                                                 DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Elektrické)),
                                              "DruhTechnickehoParametra!", {"Nazov"},
                                              Nothing, 0)
 

@@ -39,8 +39,8 @@ Public Class TechParamPlynoveVTZV3
         With SubFormPodrobnosti1
             ' Only measurement kinds with DruhVtz equal to PlynoveVTZ are offered. The device-kind
             ' list below is not filtered.
-            Fw.Win.SpolFun.BindXpoLookup(.BLookUpEditXnoDruhMerania, "Nazov", New Fw.Data.XPCollectionSun(oUow, GetType(EcoSun.Data.tDruhMerania), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", CType(EcoSun.Data.EnumDruhVTZ.PlynoveVTZ, EcoSun.Data.EnumDruhVTZ))), "DruhMerania!", New String() {"Nazov"}, Nothing, 0)
-            Fw.Win.SpolFun.BindXpoLookup(.BLookUpEditXnoTechnickeParametre, "Nazov", New Fw.Data.XPCollectionSun(oUow, GetType(EcoSun.Data.tDruhTechnickehoParametra), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", CType(EcoSun.Data.EnumDruhVTZ.PlynoveVTZ, EcoSun.Data.EnumDruhVTZ))), "DruhTechnickehoParametra!", New String() {"Nazov"}, Nothing, 0)
+            Fw.Win.SpolFun.BindXpoLookup(.BLookUpEditXnoDruhMerania, "Nazov", New Fw.Data.XPCollectionSun(oUow, GetType(EcoSun.Data.tDruhMerania), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", CType(EcoSun.Data.EnumDruhVTZ.Plynové, EcoSun.Data.EnumDruhVTZ))), "DruhMerania!", New String() {"Nazov"}, Nothing, 0)
+            Fw.Win.SpolFun.BindXpoLookup(.BLookUpEditXnoTechnickeParametre, "Nazov", New Fw.Data.XPCollectionSun(oUow, GetType(EcoSun.Data.tDruhTechnickehoParametra), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", CType(EcoSun.Data.EnumDruhVTZ.Plynové, EcoSun.Data.EnumDruhVTZ))), "DruhTechnickehoParametra!", New String() {"Nazov"}, Nothing, 0)
             Fw.Win.SpolFun.BindXpoLookup(.BLookUpEditXnoDruhZariadenia, "Popis", New Fw.Data.XPCollectionSun(oUow, GetType(EcoSun.Data.tDruhZariadeniaPlynove)), "DruhZariadeniaPlynove!", New String() {"Popis"}, Nothing, 0)
 
             ' ValueMember must stay "Oid", because BindGridLookupByOid binds EditValue to the

@@ -505,23 +505,23 @@ Public Class uPanelGridHromadnePrehliadky
     Private Function VratDrtuhVtzText(DruhVtz As EnumDruhVTZ) As String
         Dim Navratovka As String
         Select Case DruhVtz
-            Case EnumDruhVTZ.DrahovyPristrojeZariadeni
+            Case EnumDruhVTZ.Dráha
                 Navratovka = "ZARIADENIA DRÁHY"
-            Case EnumDruhVTZ.ElektricZariadeni
+            Case EnumDruhVTZ.Elektrické
                 Navratovka = "ELEKTRICKÉ ZARIADENIA"
-            Case EnumDruhVTZ.HydrantovyNadzemny
+            Case EnumDruhVTZ.Hydrant
                 Navratovka = "HYDRANTY"
             Case EnumDruhVTZ.MerneNeodstranitFin
                 Navratovka = "NEZARADENÉ ZARIADENIA"
-            Case EnumDruhVTZ.PhpZdroj
+            Case EnumDruhVTZ.PHP
                 Navratovka = "PHP ZARIADENIA"
-            Case EnumDruhVTZ.PlynovyZariadeni
+            Case EnumDruhVTZ.Plynové
                 Navratovka = "PLYNOVÉ ZARIADENIA"
-            Case EnumDruhVTZ.TlakovyZariadeni
+            Case EnumDruhVTZ.Tlakové
                 Navratovka = "TLAKOVÉ ZARIADENIA"
             Case EnumDruhVTZ.ProtipozarnePrvky
                 Navratovka = "POŽIARNE UZÁVERY"
-            Case EnumDruhVTZ.ZdvihaciZariadeni
+            Case EnumDruhVTZ.Zdvíhacie
                 Navratovka = "ZDVÍHACIE ZARIADENIA"
             ' Unknown values read the same as MerneNeodstranitFin.
             Case Else

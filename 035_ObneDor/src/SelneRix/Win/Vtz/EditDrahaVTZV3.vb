@@ -51,8 +51,8 @@ Public Class EditDrahaVTZV3
     Private Sub InitProperties()
         ' The kind is forced to runway before binding, and the group, measurement-type and
         ' parameter-type lookups below are filtered on this same value.
-        CType(EditObject, dataSelneRix.tZariadenie).DruhVtz = dataSelneRix.EnumDruhVTZ.rol_SU_DrahaVTZ
-        oPomocnyObjekt = dataSelneRix.EnumDruhVTZ.rol_SU_DrahaVTZ
+        CType(EditObject, dataSelneRix.tZariadenie).DruhVtz = dataSelneRix.EnumDruhVTZ.Dráha
+        oPomocnyObjekt = dataSelneRix.EnumDruhVTZ.Dráha
         InicializujNahladObrazkaZariadenia()
         SubFormZariadenieVTZ1.BTextEditEANEvidencneCislo.Init(EditUnitOfWork, GetType(dataSelneRix.tZariadenie), "EvidencneCislo")
         BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditEANEvidencneCislo, NameOf(dataSelneRix.tZariadenie.EvidencneCislo))
@@ -65,7 +65,7 @@ Public Class EditDrahaVTZV3
                             SpolFunES.GetStlpceOrganizacia(AplikaciaData), 750)
         BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditVyrobneCislo, NameOf(dataSelneRix.tZariadenie.SerioveCislo))
         BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, NameOf(dataSelneRix.tZariadenie.SkupinaKod),
-                   New fw.Data.XPCollectionSun(EditUnitOfWork, GetType(dataSelneRix.tSkupinaVtz), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", dataSelneRix.EnumDruhVTZ.rol_SU_DrahaVTZ)), "Skupina!",
+                   New fw.Data.XPCollectionSun(EditUnitOfWork, GetType(dataSelneRix.tSkupinaVtz), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", dataSelneRix.EnumDruhVTZ.Dráha)), "Skupina!",
                    {NameOf(dataSelneRix.tSkupinaVtz.SkupinaKod), NameOf(dataSelneRix.tSkupinaVtz.SkupinaNazov)})
         BindXpoDateEdit(SubFormZariadenieVTZ1.BDateEditDatumZaradenia, NameOf(dataSelneRix.tZariadenie.DatumZaradenia))
         BindXpoGridLookup(SubFormZariadenieVTZ1.BGridLookUpEditXnoOrganizacia, NameOf(dataSelneRix.tOrganizacia.Nazov),
@@ -93,7 +93,7 @@ Public Class EditDrahaVTZV3
         ' The schedule panel is created with the form and attached here rather than in PageInit.
         ' Its ZmenaRiadkovGridu event has to be live before the tab is ever opened.
         BXtraTabPageHarmonogram.AddPanel(panelHarmonogram, LayNew)
-        panelHarmonogram.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tVtzZariadenie.DefiniciePrehliadok), Nothing, AplikaciaWin)
+        panelHarmonogram.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tZariadenie.DefiniciePrehliadok), Nothing, AplikaciaWin)
     End Sub
     ''' <summary>
     ''' Builds the content of a tab page when that page raises PageInit. Each case creates its own
@@ -108,11 +108,11 @@ Public Class EditDrahaVTZV3
                 page.AddPanel(Panel, LayNew)
                 ' Only the inspections grid is given an edit form type for its rows; the other
                 ' grids pass Nothing.
-                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tVtzZariadenie.Prehliadky), GetType(EditPrehliadkaVTZV3), AplikaciaWin)
+                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tZariadenie.Prehliadky), GetType(EditPrehliadkaVTZV3), AplikaciaWin)
             Case BXtraTabPagePoruchy.Name
                 Dim Panel As New uPanelGridPorucha
                 page.AddPanel(Panel, LayNew)
-                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tVtzZariadenie.Poruchy), Nothing, AplikaciaWin)
+                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tZariadenie.Poruchy), Nothing, AplikaciaWin)
             Case BXtraTabPagePrilohy.Name
                 Dim Panel As New uPanelGridFileSelneRix
                 page.AddPanel(Panel, LayNew)
@@ -129,31 +129,31 @@ Public Class EditDrahaVTZV3
             Case BXtraTabPagePolozkyZariadenia.Name
                 Dim Panel As New uPanelGridPolozkyZariadenia
                 page.AddPanel(Panel, LayNew)
-                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tVtzZariadenie.Polozky), Nothing, AplikaciaWin)
+                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tZariadenie.Polozky), Nothing, AplikaciaWin)
             Case BXtraTabPageTechnickeParametre.Name
                 Dim Panel As New uPanelGridTechnickeParametre
                 page.AddPanel(Panel, LayNew)
-                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tVtzZariadenie.TechnickeParametre), Nothing, AplikaciaWin)
+                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tZariadenie.TechnickeParametre), Nothing, AplikaciaWin)
             Case BXtraTabPageBezpecnostnePrislusenstvo.Name
                 Dim Panel As New fw.Win.uPanelGrid
                 page.AddPanel(Panel, LayNew)
-                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tVtzZariadenie.BezpecnostnePrislusenstva), Nothing, AplikaciaWin)
+                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tZariadenie.BezpecnostnePrislusenstva), Nothing, AplikaciaWin)
             Case BXtraTabPageDokumentacia.Name
                 Dim Panel As New uPanelGridZoznamDokumentacie
                 page.AddPanel(Panel, LayNew)
-                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tVtzZariadenie.ZoznamDokumentacie), Nothing, AplikaciaWin)
+                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tZariadenie.ZoznamDokumentacie), Nothing, AplikaciaWin)
             Case BXtraTabPageObsluha.Name
                 Dim Panel As New uPanelGridObsluhaVTZ
                 page.AddPanel(Panel, LayNew)
-                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tVtzZariadenie.ObsluhaZariadenia), Nothing, AplikaciaWin)
+                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tZariadenie.ObsluhaZariadenia), Nothing, AplikaciaWin)
             Case BXtraTabPageMaterial.Name
                 Dim Panel As New uPanelGridMaterial
                 Panel.DC_Postfix = "material"
-                Panel.RokProperty = NameOf(dataSelneRix.tVtzZariadenie.RokPolFS)
+                Panel.RokProperty = NameOf(dataSelneRix.tZariadenie.RokPolFS)
                 ' The material grid is read-only and is split by year through RokPolFS.
                 Panel.ZakazEdit = True
                 page.AddPanel(Panel, LayNew)
-                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tVtzZariadenie.PolFS), Nothing, AplikaciaWin)
+                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tZariadenie.PolFS), Nothing, AplikaciaWin)
             ' These two pages already contain designer-placed controls, so only bindings are set
             ' up here.
             Case BXtraTabPageTechPar.Name
@@ -188,10 +188,10 @@ Public Class EditDrahaVTZV3
         BindXpoTextEdit(TechParamDrahaVTZV31.BTextEditTypoveOznacenie, NameOf(dataSelneRix.tVtzZariadenieDraha.TypoveOznacenie))
         BindXpoTextEdit(TechParamDrahaVTZV31.BTextEditPopisZariadenia, NameOf(dataSelneRix.tVtzZariadenieDraha.Popis))
         BindXpoLookup(TechParamDrahaVTZV31.BLookUpEditXnoDruhMerania, NameOf(dataSelneRix.tDruhMerania.Nazov),
-                      New fw.Data.XPCollectionSun(EditUnitOfWork, GetType(dataSelneRix.tDruhMerania), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", dataSelneRix.EnumDruhVTZ.rol_SU_DrahaVTZ)), "DruhMerania!",
+                      New fw.Data.XPCollectionSun(EditUnitOfWork, GetType(dataSelneRix.tDruhMerania), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", dataSelneRix.EnumDruhVTZ.Dráha)), "DruhMerania!",
                       {NameOf(dataSelneRix.tDruhMerania.Nazov)})
         BindXpoLookup(TechParamDrahaVTZV31.BLookUpEditXnoTechnickeParametre, NameOf(dataSelneRix.tDruhTechnickehoParametra.Nazov),
-                 New fw.Data.XPCollectionSun(EditUnitOfWork, GetType(dataSelneRix.tDruhTechnickehoParametra), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", dataSelneRix.EnumDruhVTZ.rol_SU_DrahaVTZ)), "DruhTechnickehoParametra!",
+                 New fw.Data.XPCollectionSun(EditUnitOfWork, GetType(dataSelneRix.tDruhTechnickehoParametra), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", dataSelneRix.EnumDruhVTZ.Dráha)), "DruhTechnickehoParametra!",
                  {NameOf(dataSelneRix.tDruhTechnickehoParametra.Nazov)})
         BindXpoLookup(TechParamDrahaVTZV31.BLookUpEditXnoDruhZariadenia, NameOf(dataSelneRix.tDruhZariadeniaDraha.Popis),
                       New fw.Data.XPCollectionSun(EditUnitOfWork, GetType(dataSelneRix.tDruhZariadeniaDraha)), "DruhZariadeniaDraha!",

@@ -48,8 +48,8 @@ Public Class EditElektrickeVTZ
 
     Private Sub InitProperties()
         ' DruhVtz is set on every open, including for existing records.
-        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.DruhVTZ
-        oPomocnyObjekt = EnumDruhVTZ.DruhVTZ
+        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Elektrické
+        oPomocnyObjekt = EnumDruhVTZ.Elektrické
         '------------------------
         SubFormZariadenieVTZ1.BTextEditEANEvidencneCislo.Init(EditUnitOfWork, GetType(tZariadenie), tZariadenie.Fields.EvidencneCislo.PropertyName)
         BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditEANEvidencneCislo, tZariadenieBase.Fields.EvidencneCislo.PropertyName)
@@ -229,7 +229,7 @@ Public Class EditElektrickeVTZ
                 Dim co As XPCollectionSun
                 ' Groups are filtered by the chosen electrical type, so the list changes with
                 ' every type change.
-                co = New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.DruhVTZ, typ.ToString))
+                co = New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektrické, typ.ToString))
                 BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, co,
                               tVtzZariadenieElektricke.Fields.Skupina.PropertyName + "!",
                               New String() {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})
@@ -237,9 +237,9 @@ Public Class EditElektrickeVTZ
                 'Technik je podla umiestnenia ak ma mat.
                 If EditZariadenieVtz.UdajePodlaUmiestnenia(SubFormZariadenieVTZ1.BImageComboBoxEditDruhElektrickehoZariadenia.EditValue) Then
                     If typ = EnumTypCiselnika.Vytahy Then
-                        SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh.EditValue = EditUnitOfWork.FindObject(Of tSkupinaVtz)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaKod = ?", EnumDruhVTZ.DruhVTZ, typ.ToString, "EI"))
+                        SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh.EditValue = EditUnitOfWork.FindObject(Of tSkupinaVtz)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaKod = ?", EnumDruhVTZ.Elektrické, typ.ToString, "EI"))
                     Else
-                        SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh.EditValue = EditUnitOfWork.FindObject(Of tSkupinaVtz)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaKod = ?", EnumDruhVTZ.DruhVTZ, typ.ToString, "CYREZA/A"))
+                        SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh.EditValue = EditUnitOfWork.FindObject(Of tSkupinaVtz)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaKod = ?", EnumDruhVTZ.Elektrické, typ.ToString, "CYREZA/A"))
                     End If
                     BXtraTabPagePolozkyRozvadzaca.Visibility = True
                 Else
@@ -251,7 +251,7 @@ Public Class EditElektrickeVTZ
                 Dim coDM As XPCollectionSun
                 ' Measurement kinds and technical-parameter kinds are filtered by the same type in
                 ' the same way.
-                coDM = New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.DruhVTZ, typ.ToString))
+                coDM = New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektrické, typ.ToString))
                 BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, coDM,
                               tVtzZariadenieElektricke.Fields.DruhMerania.PropertyName + "!",
                               New String() {tDruhMerania.Fields.Nazov.PropertyName})
@@ -259,7 +259,7 @@ Public Class EditElektrickeVTZ
                 SubFormPodrobnosti1.BLookUpEditXnoTechnickeParametre.DataBindings.Clear()
                 SubFormPodrobnosti1.BLookUpEditXnoTechnickeParametre.Properties.Columns.Clear()
                 Dim coDT As XPCollectionSun
-                coDT = New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.DruhVTZ, typ.ToString))
+                coDT = New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektrické, typ.ToString))
                 BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoTechnickeParametre, tDruhTechnickehoParametra.Fields.Nazov.PropertyName, coDT,
                               "DruhTechnickehoParametra!",
                               New String() {tDruhTechnickehoParametra.Fields.Nazov.PropertyName})
@@ -287,7 +287,7 @@ Public Class EditElektrickeVTZ
             SkryLayoutItemForButton(SubFormZariadenieVTZ1.BSimpleButtonHarmonogramPrehliadok, SubFormZariadenieVTZ1.LayoutControlItemTlacidloHarmonogram, "VtzModulyPrehliadky")
             ' Price group visibility is set again here from the billing module alone.
             If AplikaciaData.DajViditelnost("VtzModulyFakturacia") Then LayoutControlGroupCena.Visibility = LayoutVisibility.Always Else LayoutControlGroupCena.Visibility = LayoutVisibility.Never
-            If EditObjectZariadenie.DruhVtz = EnumDruhVTZ.DruhVTZ Then
+            If EditObjectZariadenie.DruhVtz = EnumDruhVTZ.Elektrické Then
                 LayoutControlGroupPripojeneZariadenia.Visibility = LayoutVisibility.Never
             Else
                 LayoutControlGroupPripojeneZariadenia.Visibility = LayoutVisibility.Always
@@ -541,7 +541,7 @@ Public Class EditElektrickeVTZ
                     ' group's Oid.
                     coTM = New XPCollectionSun(EditObject.Session, GetType(tCisDefiniciePrehliadky),
                                                CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.Oid = ?",
-                                                           EnumDruhVTZ.DruhVTZ, typ.ToString, skupina.Oid))
+                                                           EnumDruhVTZ.Elektrické, typ.ToString, skupina.Oid))
                     If coTM.Count > 0 Then
                         '--pre elektricke moze technik vyplnit a stlacit tlacidlo definicia preliadok
                         If EditZariadenieVtz.UdajePodlaUmiestnenia(SubFormZariadenieVTZ1.BImageComboBoxEditDruhElektrickehoZariadenia.EditValue) Then
@@ -550,9 +550,9 @@ Public Class EditElektrickeVTZ
                                 ' Lifts use group code EI and other location-based types use
                                 ' CYREZA/A. These are the same codes that SetTEZ preselects and that
                                 ' the loop in VypocetDefiniciiPrehliadok skips.
-                                VypocetDefiniciiPrehliadokElektrickyRozvod(EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.DruhVTZ, typ.ToString, "EI")))
+                                VypocetDefiniciiPrehliadokElektrickyRozvod(EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.Elektrické, typ.ToString, "EI")))
                             Else
-                                VypocetDefiniciiPrehliadokElektrickyRozvod(EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.DruhVTZ, typ.ToString, "CYREZA/A")))
+                                VypocetDefiniciiPrehliadokElektrickyRozvod(EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.Elektrické, typ.ToString, "CYREZA/A")))
                             End If
                         Else
                             VypocetDefiniciiPrehliadok(coTM, True)
@@ -600,7 +600,7 @@ Public Class EditElektrickeVTZ
                         If skupina IsNot Nothing Then
                             coTM = New XPCollectionSun(EditObject.Session, GetType(tCisDefiniciePrehliadky),
                                                        CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.Oid = ?",
-                                                               EnumDruhVTZ.DruhVTZ, typ.ToString, skupina.Oid))
+                                                               EnumDruhVTZ.Elektrické, typ.ToString, skupina.Oid))
                             If coTM.Count > 0 Then
                                 '--pre elektricke moze technik vyplnit a stlacit tlacidlo definicia preliadok
                                 If EditZariadenieVtz.UdajePodlaUmiestnenia(SubFormZariadenieVTZ1.BImageComboBoxEditDruhElektrickehoZariadenia.EditValue) Then
@@ -618,9 +618,9 @@ Public Class EditElektrickeVTZ
                                         If druhObjektu IsNot Nothing And vplyvProstredia IsNot Nothing Then
                                             '---generovat --elektricky rozvod
                                             If typ = EnumTypCiselnika.Vytahy Then
-                                                VypocetDefiniciiPrehliadokElektrickyRozvod(EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.DruhVTZ, typ.ToString, "EI")))
+                                                VypocetDefiniciiPrehliadokElektrickyRozvod(EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.Elektrické, typ.ToString, "EI")))
                                             Else
-                                                VypocetDefiniciiPrehliadokElektrickyRozvod(EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.DruhVTZ, typ.ToString, "CYREZA/A")))
+                                                VypocetDefiniciiPrehliadokElektrickyRozvod(EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.Elektrické, typ.ToString, "CYREZA/A")))
                                             End If
 
                                         End If

@@ -50,9 +50,9 @@ Public Class EditTlakoveVTZ
 
         ' The kind is set before any binding, so the kind-filtered lookups below match the object
         ' being edited.
-        DirectCast(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.TlakoveZariadeniaVTZ
+        DirectCast(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Tlakové
         ' This value is replaced at the end of the constructor.
-        oPomocnyObjekt = EnumDruhVTZ.TlakoveZariadeniaVTZ
+        oPomocnyObjekt = EnumDruhVTZ.Tlakové
 
         ' The editor is initialised with the unit of work and target column before it is bound to
         ' the same property.
@@ -62,7 +62,7 @@ Public Class EditTlakoveVTZ
         BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditVyrobneCislo, "SerioveCislo")
         ' Groups are limited to the pressure kind. By the XPO convention, the trailing "!" binds
         ' the referenced object itself rather than its key.
-        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, "SkupinaKod", New XPCollectionSun(Me.EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.TlakoveZariadeniaVTZ)), "Skupina!", New String() {"SkupinaKod", "SkupinaNazov"})
+        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, "SkupinaKod", New XPCollectionSun(Me.EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Tlakové)), "Skupina!", New String() {"SkupinaKod", "SkupinaNazov"})
         BindXpoDateEdit(SubFormZariadenieVTZ1.BDateEditDatumZaradenia, "DatumZaradenia")
         BindXpoGridLookup(SubFormZariadenieVTZ1.BGridLookUpEditXnoOrganizacia, "Nazov", New XPServerCollectionSourceSun(Me.EditUnitOfWork, GetType(tOrganizacia)), "Organizacia!", New String() {"Nazov", tOrganizaciaBase.Fields.PostovaAdresa.CelaAdresa.PropertyName}, 0)
         BindXpoGridLookup(SubFormZariadenieVTZ1.BGridLookUpEditXnoPrevadzka, "Nazov", New XPServerCollectionSourceSun(Me.EditUnitOfWork, GetType(tPrevadzka)), "Prevadzka!", New String() {"Nazov"}, 0)
@@ -88,8 +88,8 @@ Public Class EditTlakoveVTZ
         BindXpoTextEdit(SubFormPodrobnosti1.BTextEditVyrobca, NameOf(tZariadenie.Vyrobca))
         BindXpoTextEdit(SubFormPodrobnosti1.BTextEditTypoveOznacenie, NameOf(tZariadenie.TypoveOznacenie))
         BindXpoTextEdit(SubFormPodrobnosti1.BTextEditPopisZariadenia, NameOf(tZariadenie.Popis))
-        BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoDruhMerania, "Nazov", New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.TlakoveZariadeniaVTZ)), "DruhMerania!", New String() {"Nazov"})
-        BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoTechnickeParametre, "Nazov", New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.TlakoveZariadeniaVTZ)), "DruhTechnickehoParametra!", New String() {"Nazov"})
+        BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoDruhMerania, "Nazov", New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Tlakové)), "DruhMerania!", New String() {"Nazov"})
+        BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoTechnickeParametre, "Nazov", New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Tlakové)), "DruhTechnickehoParametra!", New String() {"Nazov"})
         BindXpoLookup(SubFormPodrobnosti1.BLookUpEditXnoDruhZariadenia, "Popis", New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhZariadeniaTlakove)), "DruhZariadeniaTlakove!", New String() {"Popis"})
         BindXpoTextEdit(SubFormPodrobnosti1.BTextEditOsvedcenie, "Osvedcenie")
     End Sub
@@ -273,7 +273,7 @@ Public Class EditTlakoveVTZ
 
         ' InitProperties sets the pressure kind, so when it has run the Else branch is the one
         ' taken.
-        If DirectCast(EditObjectZariadenie.DruhVtz, EnumDruhVTZ) = EnumDruhVTZ.ElektrickeZariadeniaVTZ Then
+        If DirectCast(EditObjectZariadenie.DruhVtz, EnumDruhVTZ) = EnumDruhVTZ.Elektrické Then
             LayoutControlGroupPripojeneZariadenia.Visibility = LayoutVisibility.Never
             SubFormZariadenieVTZ1.LayoutControlItemDruhElektrickehoZariadenia.Visibility = LayoutVisibility.Always
         Else

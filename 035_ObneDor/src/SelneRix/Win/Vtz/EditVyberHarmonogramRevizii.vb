@@ -315,34 +315,34 @@ Public Class EditVyberHarmonogramRevizii
 
             '--- kvôli problematickej tyve - musí byť do prepadákov vždy doplnené nové typy
             Select Case lAktZariadenie.DruhVtz
-                Case EnumDruhVTZ.tVtzZariadenieDraha
+                Case EnumDruhVTZ.Dráha
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieDraha).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieElektricke
+                Case EnumDruhVTZ.Elektrické
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieElektricke).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieHydrant
+                Case EnumDruhVTZ.Hydrant
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieHydrant).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieNezaradene
+                Case EnumDruhVTZ.Nezaradené
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieNezaradene).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadeniePHP
+                Case EnumDruhVTZ.PHP
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadeniePHP).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadeniePlynove
+                Case EnumDruhVTZ.Plynové
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadeniePlynove).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieTlakove
+                Case EnumDruhVTZ.Tlakové
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieTlakove).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzPoziarnyUzaver
+                Case EnumDruhVTZ.Uzavery
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzPoziarnyUzaver).DefiniciePrehliadok)
 
                 Case EnumDruhVTZ.tVtzZariadenieZdvihacie
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieZdvihacie).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieKalibracia
+                Case EnumDruhVTZ.Kalibrácia
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieKalibracia).DefiniciePrehliadok)
 
             End Select
@@ -409,7 +409,7 @@ Public Class EditVyberHarmonogramRevizii
                 End If
 
                 ' Column B is filled only for electric devices; other kinds leave it empty.
-                If lZariadeni.DruhVtz = EnumDruhVTZ.tVtzZariadenieElektricke Then
+                If lZariadeni.DruhVtz = EnumDruhVTZ.Elektrické Then
                     lWsh.Cells(lPocStlpcov, 1).Value = CType(lZariadeni, tVtzZariadenieElektricke).TypZariadeniaElektricke.ToString
                 End If
 
@@ -886,34 +886,34 @@ Public Class EditVyberHarmonogramRevizii
 
             '--- kvôli problematickej tyve - musí byť do prepadákov vždy doplnené nové typy
             Select Case lAktZariadenie.DruhVtz
-                Case EnumDruhVTZ.tVtzZariadenieDraha
+                Case EnumDruhVTZ.Dráha
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieDraha).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieElektricke
+                Case EnumDruhVTZ.Elektrické
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieElektricke).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieHydrant
+                Case EnumDruhVTZ.Hydrant
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieHydrant).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieNezaradene
+                Case EnumDruhVTZ.Nezaradené
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieNezaradene).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadeniePHP
+                Case EnumDruhVTZ.PHP
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadeniePHP).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadeniePlynove
+                Case EnumDruhVTZ.Plynové
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadeniePlynove).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieTlakove
+                Case EnumDruhVTZ.Tlakové
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieTlakove).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzPoziarnyUzaver
+                Case EnumDruhVTZ.Uzavery
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzPoziarnyUzaver).DefiniciePrehliadok)
 
                 Case EnumDruhVTZ.tVtzZariadenieZdvihacie
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieZdvihacie).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieKalibracia
+                Case EnumDruhVTZ.Kalibrácia
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieKalibracia).DefiniciePrehliadok)
 
             End Select
@@ -964,7 +964,7 @@ Public Class EditVyberHarmonogramRevizii
                     lUmiestnenie = lUmiestnieEko
                 End If
 
-                If lZariadeni.DruhVtz = EnumDruhVTZ.tVtzZariadenieElektricke Then
+                If lZariadeni.DruhVtz = EnumDruhVTZ.Elektrické Then
                     lWsh.Cells(lPocStlpcov, 1).Value = CType(lZariadeni, tVtzZariadenieElektricke).TypZariadeniaElektricke.ToString
                 End If
 

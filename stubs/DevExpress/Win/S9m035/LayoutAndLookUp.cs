@@ -1,0 +1,25 @@
+// Stands in for DevExpress.XtraLayout.Utils.BaseItemCollection (the base of a layout group's Items, which 035's
+// designers cast to before AddRange) and RepositoryItemLookUpEdit.AllowDropDownWhenReadOnly (kept as set).
+using DevExpress.Utils;
+
+namespace DevExpress.XtraLayout.Utils
+{
+    public class BaseItemCollection
+    {
+        /// <summary>Adds the items to the group whose collection this is.</summary>
+        public void AddRange(BaseLayoutItem[] items) { foreach (var i in items) ((LayoutGroupItemCollection)this).Add(i); }
+    }
+}
+
+namespace DevExpress.XtraLayout
+{
+    public partial class LayoutGroupItemCollection : Utils.BaseItemCollection { }
+}
+
+namespace DevExpress.XtraEditors.Repository
+{
+    public partial class RepositoryItemLookUpEdit
+    {
+        public DefaultBoolean AllowDropDownWhenReadOnly { get; set; } = DefaultBoolean.Default;
+    }
+}
