@@ -42,7 +42,7 @@ Partial Class EditDraha
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.RtFpanelPoznamka = New ObneDor.Fw.Win.RTFpanel()
         Me.UPanelGridPeriodicita = New ObneDor.Fw.Win.uPanelGrid()
-        Me.UPanelGridFilePrilohy = New ObneDor.EcoSun.Win.Vtz.uPanelGridFileEcoSun()
+        Me.UPanelGridFilePrilohy = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
         Me.RepositoryItemComboBox2 = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BTextEditDrahaVyskovaUroven = New ObneDor.Fw.Win.bTextEdit()
         Me.BTextEditDrahaRozchod = New ObneDor.Fw.Win.bTextEdit()

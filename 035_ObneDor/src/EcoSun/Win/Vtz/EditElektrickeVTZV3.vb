@@ -575,7 +575,7 @@ Public Class EditElektrickeVTZV3
                 Else
                     ' A code-list row without a scale defaults to months, the same scale the
                     ' location-based definitions use.
-                    oDefP.Mierka = eMierka.mesiac
+                    oDefP.Mierka = eMierka.Mesiace
                 End If
                 oDefP.ZariadenieElektricke = CType(Me.EditObject, tVtzZariadenieElektricke)
                 CType(Me.EditObject, tVtzZariadenieElektricke).DefiniciePrehliadok.Add(oDefP)
@@ -629,7 +629,7 @@ Public Class EditElektrickeVTZV3
             Else
                 oDefP.Interval = pVP
             End If
-            oDefP.Mierka = eMierka.mesiac
+            oDefP.Mierka = eMierka.Mesiace
             ' Space and environment are copied only when the location editor holds a value.
             If Not SubFormZariadenieVTZ1.BLookUpEditXnoUmiestnenie.EditValue Is Nothing Then
                 oDefP.Priestor = cPriestor

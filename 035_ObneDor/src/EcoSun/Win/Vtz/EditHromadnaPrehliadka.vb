@@ -87,12 +87,12 @@ Public Class EditHromadnaPrehliadka
         ' object and is saved with the form.
         For Each ovtzPres As tPrehliadka In EditObjectHromadnaPrehliadka.Prehliadky
             If ovtzPres.StavReviznejSpravy = EnumStavReviznejSpravy.Schvalena Then
-                ovtzPres.StavReviznejSpravy = EnumStavReviznejSpravy.Editovatelna
+                ovtzPres.StavReviznejSpravy = EnumStavReviznejSpravy.Otvorená
                 ovtzPres.SaveAndCommit()
             End If
         Next
         If EditObjectHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Schvalena Then
-            EditObjectHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Editovatelna
+            EditObjectHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Otvorená
             Info.Vystraha("Revízna správa je sprístupnená pre editáciu !")
         End If
 

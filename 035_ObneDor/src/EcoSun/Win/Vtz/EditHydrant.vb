@@ -251,7 +251,7 @@ Partial Public Class EditHydrant
                 If DataSpolFun.MaHodnotu(Definicia.Mierka) Then
                     DefiniciaPrehliadky.Mierka = Definicia.Mierka
                 Else
-                    DefiniciaPrehliadky.Mierka = eMierka.Mesiac
+                    DefiniciaPrehliadky.Mierka = eMierka.Mesiace
                 End If
                 DirectCast(EditObject, tVtzZariadenieHydrant).DefiniciePrehliadok.Add(DefiniciaPrehliadky)
             Next

@@ -27,7 +27,7 @@ Partial Class EditOsvedcenieOsoba
         Me.BCheckEditNezahrnatDoPlanuSkol = New ObneDor.Fw.Win.bCheckEdit()
         Me.BLookUpEditXnoOsoba = New ObneDor.Fw.Win.bLookUpEditXno()
         Me.UPanelSkupinaOpravneniaOsoba = New ObneDor.EcoSun.Win.Vtz.uPanelGridSkupinaOpravneniaOsoba()
-        Me.UPanelDruhSkoleniaOsoba = New ObneDor.EcoSun.Win.Vtz.uPanelGridDruhSkoleniaOsoba()
+        Me.UPanelDruhSkoleniaOsoba = New ObneDor.EcoSun.Win.uPanelGridDruhSkoleniaOsoba()
         Me.BLookUpEditXnoOpakovaneSkolenie = New ObneDor.Fw.Win.bLookUpEditXno()
         Me.BTextEditCislo = New ObneDor.Fw.Win.bTextEdit()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()

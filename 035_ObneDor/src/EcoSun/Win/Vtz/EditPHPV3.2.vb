@@ -111,7 +111,7 @@ Partial Public Class EditPHPV3
                 If DataSpolFun.MaHodnotu(def.Mierka) Then
                     oDefinciaPrehliadky.Mierka = def.Mierka
                 Else
-                    oDefinciaPrehliadky.Mierka = Data.eMierka.DniKalendarove
+                    oDefinciaPrehliadky.Mierka = Data.eMierka.Dni
                 End If
 
                 CType(Me.EditObject, Data.tVtzZariadeniePHP).DefiniciePrehliadok.Add(oDefinciaPrehliadky)

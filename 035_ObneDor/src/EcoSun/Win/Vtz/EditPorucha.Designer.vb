@@ -41,7 +41,7 @@ Partial Class EditPorucha
     Friend WithEvents BLookUpEditXnoDruhPoruchy As Fw.Win.bLookUpEditXno
     Friend WithEvents LayoutControlItemDruhPrehliadky As Fw.Win.bLayoutControlItem
     Friend WithEvents UPanelGridFilePrilohy As Fw.Win.uPanelGridFile
-    Friend WithEvents UPanelGridPraca As ObneDor.EcoSun.Win.Vtz.uPanelGridPraca
+    Friend WithEvents UPanelGridPraca As ObneDor.SelneRix.Win.uPanelGridPraca
     Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
     Friend WithEvents LayoutControlGroup5 As Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem7 As Fw.Win.bLayoutControlItem

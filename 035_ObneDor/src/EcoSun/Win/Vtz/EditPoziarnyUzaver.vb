@@ -162,7 +162,7 @@ Partial Public Class EditPoziarnyUzaver
             If DataSpolFun.MaHodnotu(zo.Mierka) Then
                 obj.Mierka = zo.Mierka
             Else
-                obj.Mierka = eMierka.R
+                obj.Mierka = eMierka.Rok
             End If
 
             CType(EditObject, tVtzPoziarnyUzaver).DefiniciePrehliadok.Add(obj)

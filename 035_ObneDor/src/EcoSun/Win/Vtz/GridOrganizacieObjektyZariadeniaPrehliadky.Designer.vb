@@ -24,9 +24,9 @@ Partial Class GridOrganizacieObjektyZariadeniaPrehliadky
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridOrganizacieObjektyZariadeniaPrehliadky))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.UPanelGridPrehliadky = New ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadky()
-        Me.UPanelGridZariadenie = New ObneDor.EcoSun.Win.Vtz.uPanelGridZariadenie()
+        Me.UPanelGridZariadenie = New ObneDor.EcoSun.Win.uPanelGridZariadenie()
         Me.UPanelGridObjekt = New ObneDor.EcoSun.Win.Vtz.uPanelGridObjekt()
-        Me.UPanelGridOrganizacia = New ObneDor.EcoSun.Win.Vtz.uPanelGridOrganizacia()
+        Me.UPanelGridOrganizacia = New ObneDor.EcoSun.Win.uPanelGridOrganizacia()
         Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()
@@ -275,10 +275,10 @@ Partial Class GridOrganizacieObjektyZariadeniaPrehliadky
 
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents Root As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridOrganizacia As ObneDor.EcoSun.Win.Vtz.uPanelGridOrganizacia
+    Friend WithEvents UPanelGridOrganizacia As ObneDor.EcoSun.Win.uPanelGridOrganizacia
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents UPanelGridPrehliadky As ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadky
-    Friend WithEvents UPanelGridZariadenie As ObneDor.EcoSun.Win.Vtz.uPanelGridZariadenie
+    Friend WithEvents UPanelGridZariadenie As ObneDor.EcoSun.Win.uPanelGridZariadenie
     Friend WithEvents UPanelGridObjekt As ObneDor.EcoSun.Win.Vtz.uPanelGridObjekt
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem

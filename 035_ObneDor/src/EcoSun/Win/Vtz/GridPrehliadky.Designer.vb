@@ -29,7 +29,7 @@ Partial Class GridPrehliadky
         Me.UPanelGridPrehliadkyZariadeni = New ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadkyVsetky()
         Me.UPanelGridMeranie1 = New ObneDor.SelneRix.Win.Vtz.uPanelGridMeranie()
         Me.UPanelGridNedostatky = New ObneDor.EcoSun.Win.Vtz.uPanelGridNedostatok()
-        Me.UPanelGridPraca = New ObneDor.EcoSun.Win.Vtz.uPanelGridPraca()
+        Me.UPanelGridPraca = New ObneDor.SelneRix.Win.uPanelGridPraca()
         Me.RtFpanelPoznamky = New ObneDor.Fw.Win.RTFpanel()
         Me.UPanelGridFileFoto = New ObneDor.Fw.Win.uPanelGridFile()
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
@@ -663,7 +663,7 @@ Partial Class GridPrehliadky
     Friend WithEvents LayoutControlGroup3 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents SplitterItem1 As ObneDor.Fw.Win.bSplitterItem
-    Friend WithEvents UPanelGridPraca As ObneDor.EcoSun.Win.Vtz.uPanelGridPraca
+    Friend WithEvents UPanelGridPraca As ObneDor.SelneRix.Win.uPanelGridPraca
     Private WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
     Friend WithEvents LayoutControlGroup5 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem

@@ -116,12 +116,12 @@ Public Class uPanelGridHromadnePrehliadky
         If lViewGetRow IsNot Nothing Then
             Dim oHromadnaPrehliadka As tHromadnaPrehliadka = lViewGetRow
             For Each oPrehliadka As tPrehliadka In oHromadnaPrehliadka.Prehliadky
-                If oPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzamknuta Then
+                If oPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
                     oPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Odomknuta
                     oPrehliadka.SaveAndCommit()
                 End If
             Next
-            If oHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzamknuta Then
+            If oHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
                 oHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Odomknuta
                 oHromadnaPrehliadka.SaveAndCommit()
                 Call Fw.Win.Info.Vystraha("Revízna správa je sprístupnená pre editáciu !")

@@ -316,7 +316,7 @@ Public Class uPanelGridPrehliadkyV3
 
             ' Only a Zamknuta report is moved to ZamknutaNano and committed at once. Any other
             ' state is left unchanged with no message.
-            If lPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Zamknuta Then
+            If lPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
                 lPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.ZamknutaNano
                 lPrehliadka.SaveAndCommit()
                 Info.Vystraha("Revízna správa je sprístupnená pre editáciu !")

@@ -193,7 +193,7 @@ Partial Public Class EditHydrantV3
                 If DataSpolFun.MaHodnotu(def.Mierka) Then
                     definiciaPrehliadky.Mierka = def.Mierka
                 Else
-                    definiciaPrehliadky.Mierka = eMierka.eRok
+                    definiciaPrehliadky.Mierka = eMierka.Rok
                 End If
                 CType(EditObject, tVtzZariadenieHydrant).DefiniciePrehliadok.Add(definiciaPrehliadky)
 

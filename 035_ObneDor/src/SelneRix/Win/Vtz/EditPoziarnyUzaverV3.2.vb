@@ -144,7 +144,7 @@ Partial Public Class EditPoziarnyUzaverV3
                 If DataSpolFun.MaHodnotu(def.Mierka) Then
                     ndef.Mierka = def.Mierka
                 Else
-                    ndef.Mierka = eMierka.Tyzden
+                    ndef.Mierka = eMierka.Tyzdne
                 End If
                 CType(EditObject, tVtzPoziarnyUzaver).DefiniciePrehliadok.Add(ndef)
             Next

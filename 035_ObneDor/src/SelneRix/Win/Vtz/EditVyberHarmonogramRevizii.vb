@@ -491,11 +491,11 @@ Public Class EditVyberHarmonogramRevizii
                         ' before today it goes to column K in red.
                         If lDatumPrehliadky <= Today Then
                             Select Case lPrehliadkaDefnica.Mierka
-                                Case eMierka.Den
+                                Case eMierka.Dni
                                     lTerminKonecny = lDatumPrehliadky.AddDays(lPrehliadkaDefnica.Interval)
-                                Case eMierka.Tyzden
+                                Case eMierka.Tyzdne
                                     lTerminKonecny = lDatumPrehliadky.AddDays(lPrehliadkaDefnica.Interval * 7)
-                                Case eMierka.Mesiac
+                                Case eMierka.Mesiace
                                     lTerminKonecny = lDatumPrehliadky.AddMonths(lPrehliadkaDefnica.Interval)
                             End Select
                             If lTerminKonecny <= Today Then
@@ -532,7 +532,7 @@ Public Class EditVyberHarmonogramRevizii
                         ' 20.05. in the first year column, leaves the second empty and fills the
                         ' third.
                         Do While lDatumPrehliadky.Year < lRok
-                            If lPrehliadkaDefnica.Interval < 12 Or lPrehliadkaDefnica.Mierka <> eMierka.Mesiac Then
+                            If lPrehliadkaDefnica.Interval < 12 Or lPrehliadkaDefnica.Mierka <> eMierka.Mesiace Then
                                 lDatumPrehliadky = lDatumPrehliadky.AddYears(1)
                             Else
                                 lDatumPrehliadky = lDatumPrehliadky.AddYears(lPrehliadkaDefnica.Interval / 12)
@@ -1034,8 +1034,8 @@ Public Class EditVyberHarmonogramRevizii
                         ' months adds one year, and 12 months or more adds Interval / 12 years,
                         ' rounded to even.
                         If lDatumPrehliadky <= Today Then
-                            If lPrehliadkaDefnica.Interval < 12 Or lPrehliadkaDefnica.Mierka <> eMierka.Mesiac Then
-                                If lPrehliadkaDefnica.Mierka = eMierka.Mesiac Then
+                            If lPrehliadkaDefnica.Interval < 12 Or lPrehliadkaDefnica.Mierka <> eMierka.Mesiace Then
+                                If lPrehliadkaDefnica.Mierka = eMierka.Mesiace Then
                                     lTerminKonecny = lDatumPrehliadky.AddMonths(lPrehliadkaDefnica.Interval)
                                 Else
                                     lTerminKonecny = lDatumPrehliadky.AddYears(1)
@@ -1068,7 +1068,7 @@ Public Class EditVyberHarmonogramRevizii
                     For lRok = datumOd.Year To datumDo.Year
                         lPocetRiadkovPrehliadok = lPocStlpcov
                         '--- kvôli prehliadkam v mesačnej frekvencii
-                        If lPrehliadkaDefnica.Interval > 0 AndAlso lPrehliadkaDefnica.Interval < 12 AndAlso lPrehliadkaDefnica.Mierka = eMierka.Mesiac Then
+                        If lPrehliadkaDefnica.Interval > 0 AndAlso lPrehliadkaDefnica.Interval < 12 AndAlso lPrehliadkaDefnica.Mierka = eMierka.Mesiace Then
                             ' A step of fewer than 12 months cannot pass over a whole calendar
                             ' year, so this loop always stops inside lRok.
                             If lTerminKonecny.Year < lRok Then
@@ -1105,7 +1105,7 @@ Public Class EditVyberHarmonogramRevizii
                             '----- normálne prehliadky
 
                             Do While lDatumPrehliadky.Year < lRok
-                                If lPrehliadkaDefnica.Interval < 12 Or lPrehliadkaDefnica.Mierka <> eMierka.Mesiac Then
+                                If lPrehliadkaDefnica.Interval < 12 Or lPrehliadkaDefnica.Mierka <> eMierka.Mesiace Then
                                     lDatumPrehliadky = lDatumPrehliadky.AddYears(1)
                                 Else
                                     lDatumPrehliadky = lDatumPrehliadky.AddYears(lPrehliadkaDefnica.Interval / 12)

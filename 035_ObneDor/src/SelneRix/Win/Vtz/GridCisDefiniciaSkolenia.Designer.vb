@@ -23,7 +23,7 @@ Partial Class GridCisDefiniciaSkolenia
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridCisDefiniciaSkolenia))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelSkupinaSkoleni = New ObneDor.SelneRix.Win.Vtz.uPanelGridSkupinaSkoleni()
+        Me.UPanelSkupinaSkoleni = New ObneDor.EcoSun.Win.uPanelGridSkupinaSkoleni()
         Me.UPanelDruhSkolenia = New ObneDor.SelneRix.Win.Vtz.uPanelGridDruhSkolenia()
         Me.UPanelGridCisDefiniciaSkolenia = New ObneDor.EcoSun.Win.Vtz.uPanelGridCisDefSkolenia()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()

@@ -26,17 +26,17 @@ Partial Class GridOrganizaciaVtz
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.UPanelGridPrehliadky = New ObneDor.EcoSun.Win.Vtz.uPanelGridPrehliadky()
         Me.UPanelGridObjekt = New ObneDor.EcoSun.Win.Vtz.uPanelGridObjekt()
-        Me.UPanelGridZariadenie = New ObneDor.SelneRix.Win.Vtz.uPanelGridZariadenie()
-        Me.UPanelGridSkolenie = New ObneDor.SelneRix.Win.Vtz.uPanelGridSkolenie()
+        Me.UPanelGridZariadenie = New ObneDor.EcoSun.Win.uPanelGridZariadenie()
+        Me.UPanelGridSkolenie = New ObneDor.EcoSun.Win.uPanelGridSkolenie()
         Me.UPanelGridOpravnenieOrganizacia = New ObneDor.EcoSun.Win.Vtz.uPanelGridOpravnenieOrganizacia()
         Me.UPanelGridPorucha = New ObneDor.EcoSun.Win.Vtz.uPanelGridPorucha()
         Me.UPanelGridPrilohy = New ObneDor.SelneRix.Win.uPanelGridFileSelneRix()
-        Me.UPanelGridPrevadzka = New ObneDor.SelneRix.Win.Vtz.uPanelGridPrevadzka()
-        Me.UPanelGridOsoba = New ObneDor.SelneRix.Win.Vtz.uPanelGridOsoba()
-        Me.UPanelGridCislo = New ObneDor.SelneRix.Win.Vtz.uPanelGridCislo()
-        Me.UPanelGridAdresa = New ObneDor.SelneRix.Win.Vtz.uPanelGridAdresa()
+        Me.UPanelGridPrevadzka = New ObneDor.EcoSun.Win.uPanelGridPrevadzka()
+        Me.UPanelGridOsoba = New ObneDor.EcoSun.Win.uPanelGridOsoba()
+        Me.UPanelGridCislo = New ObneDor.EcoSun.Win.uPanelGridCislo()
+        Me.UPanelGridAdresa = New ObneDor.EcoSun.Win.uPanelGridAdresa()
         Me.RtFpanelPoznamka = New ObneDor.Fw.Win.RTFpanel()
-        Me.UPanelGridOrganizacia = New ObneDor.SelneRix.Win.Vtz.uPanelGridOrganizacia()
+        Me.UPanelGridOrganizacia = New ObneDor.EcoSun.Win.uPanelGridOrganizacia()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()
@@ -733,7 +733,7 @@ Partial Class GridOrganizaciaVtz
 
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridOrganizacia As ObneDor.SelneRix.Win.Vtz.uPanelGridOrganizacia
+    Friend WithEvents UPanelGridOrganizacia As ObneDor.EcoSun.Win.uPanelGridOrganizacia
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
     Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
@@ -749,7 +749,7 @@ Partial Class GridOrganizaciaVtz
     Friend WithEvents LayoutControlGroup11 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents SplitterItem1 As ObneDor.Fw.Win.bSplitterItem
     Friend WithEvents LayoutControlGroup12 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridAdresa As ObneDor.SelneRix.Win.Vtz.uPanelGridAdresa
+    Friend WithEvents UPanelGridAdresa As ObneDor.EcoSun.Win.uPanelGridAdresa
     Friend WithEvents RtFpanelPoznamka As ObneDor.Fw.Win.RTFpanel
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
