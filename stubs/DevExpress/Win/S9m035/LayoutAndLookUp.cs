@@ -1,5 +1,5 @@
 // Stands in for DevExpress.XtraLayout.Utils.BaseItemCollection (the base of a layout group's Items, which 035's
-// designers cast to before AddRange) and RepositoryItemLookUpEdit.AllowDropDownWhenReadOnly (kept as set).
+// designers cast to before AddRange) and RepositoryItemPopupBase.AllowDropDownWhenReadOnly (kept as set).
 using DevExpress.Utils;
 
 namespace DevExpress.XtraLayout.Utils
@@ -18,7 +18,7 @@ namespace DevExpress.XtraLayout
 
 namespace DevExpress.XtraEditors.Repository
 {
-    public partial class RepositoryItemLookUpEdit
+    public partial class RepositoryItemPopupBase
     {
         public DefaultBoolean AllowDropDownWhenReadOnly { get; set; } = DefaultBoolean.Default;
     }
