@@ -35,7 +35,7 @@ Partial Class EditElektricke
                 ' gets none. If no group with the code exists, FindObject leaves the lookup empty.
                 If EditZariadenieVtz.UdajePodlaUmiestnenia(BEnumGridLookUpEditTypElektrickehoZariadenia.EditValue) Then
                     If eTZ <> EnumTypCiselnika.ElektrickyRozvod70 Then
-                        If eTZ = EnumTypCiselnika.ElektrickyRozvod Then
+                        If eTZ = EnumTypCiselnika.Elektrický_rozvod Then
                             ' pre všeobecné elektrické zariadenia má byť automaticky vybrané: Všeobecné elektrické zariadenie (s identifikátorom EI)
                             BLookUpEditXnoSkupinaDruh.EditValue = EditUnitOfWork.FindObject(Of tSkupinaVtz)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaKod = ?", EnumDruhVTZ.Elektrické, eTZ.ToString, "EI"))
                         Else
@@ -386,7 +386,7 @@ Partial Class EditElektricke
                         ' rows and ask before generating.
                         If EditZariadenieVtz.UdajePodlaUmiestnenia(BEnumGridLookUpEditTypElektrickehoZariadenia.EditValue) Then
                             VypocetDefiniciiPrehliadok(collCisDefinacciePrehliadky, False)
-                            If enumTEZ = EnumTypCiselnika.ElektrickyRozvod Then
+                            If enumTEZ = EnumTypCiselnika.Elektrický_rozvod Then
                                 VypocetDefiniciiPrehliadokElektrickyRozvod(EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.Elektrické, enumTEZ.ToString, "EI")))
                             Else
                                 VypocetDefiniciiPrehliadokElektrickyRozvod(EditUnitOfWork.FindObject(Of tCisDefiniciePrehliadky)(CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ? AND SkupinaVtz.SkupinaKod = ?", EnumDruhVTZ.Elektrické, enumTEZ.ToString, "CYREZA/A")))

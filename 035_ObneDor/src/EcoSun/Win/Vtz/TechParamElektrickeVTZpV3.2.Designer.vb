@@ -222,7 +222,7 @@ Partial Class TechParamElektrickeVTZpV3
         Me.BRadioGroupKategoriaSpotrebica.Location = New System.Drawing.Point(75, 47)
         Me.BRadioGroupKategoriaSpotrebica.Name = "BRadioGroupKategoriaSpotrebica"
         Me.BRadioGroupKategoriaSpotrebica.Properties.Columns = 2
-        Me.BRadioGroupKategoriaSpotrebica.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(ObneDor.EcoSun.Data.EnumKategoriaSpotrebica.Spotrebič, "Spotrebič"), New DevExpress.XtraEditors.Controls.RadioGroupItem(ObneDor.EcoSun.Data.EnumKategoriaSpotrebica.Ručné_náradie, "Ručné náradie")})
+        Me.BRadioGroupKategoriaSpotrebica.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(ObneDor.EcoSun.Data.EnumKategoriaSpotrebica.Spotrebic, "Spotrebič"), New DevExpress.XtraEditors.Controls.RadioGroupItem(ObneDor.EcoSun.Data.EnumKategoriaSpotrebica.RucneNaradie, "Ručné náradie")})
         Me.BRadioGroupKategoriaSpotrebica.Size = New System.Drawing.Size(254, 26)
         Me.BRadioGroupKategoriaSpotrebica.StyleController = Me.BLayoutControlTechParamTlakoveVTZ
         Me.BRadioGroupKategoriaSpotrebica.TabIndex = 33

@@ -481,19 +481,19 @@ Public Class uPanelGridHromadnePrehliadky
     Private Function VratTypElektrickehoZariadeniaText(TypElektrickehoZariadenia As EnumTypCiselnika) As String
         Dim Navratovka As String
         Select Case TypElektrickehoZariadenia
-            Case EnumTypCiselnika.ElRozvod
+            Case EnumTypCiselnika.Elektrický_rozvod
                 Navratovka = "El. rozvod"
             Case EnumTypCiselnika.Bleskozvod
                 Navratovka = "Bleskozvod"
-            Case EnumTypCiselnika.Spotrebic
+            Case EnumTypCiselnika.Elektrický_spotrebič
                 Navratovka = "Spotrebič"
-            Case EnumTypCiselnika.StatickaElektrina
+            Case EnumTypCiselnika.Statická_elektrina
                 Navratovka = "Statická elektrina"
-            Case EnumTypCiselnika.Naradie
+            Case EnumTypCiselnika.Ručné_náradie
                 Navratovka = "Náradie"
-            Case EnumTypCiselnika.Slaboprud
+            Case EnumTypCiselnika.Slaboprúdové_zariadenie
                 Navratovka = "Slaboprúd"
-            Case EnumTypCiselnika.TechnologickeZariadenie
+            Case EnumTypCiselnika.Technologické_zariadenie
                 Navratovka = "Technologické zariadenie"
             ' Unknown values read the same as TechnologickeZariadenie.
             Case Else
