@@ -116,12 +116,12 @@ Public Class uPanelGridHromadnePrehliadky
         If lViewGetRow IsNot Nothing Then
             Dim oHromadnaPrehliadka As tHromadnaPrehliadka = lViewGetRow
             For Each oPrehliadka As tPrehliadka In oHromadnaPrehliadka.Prehliadky
-                If oPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzamknuta Then
+                If oPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
                     oPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Odomknuta
                     oPrehliadka.SaveAndCommit()
                 End If
             Next
-            If oHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzamknuta Then
+            If oHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
                 oHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Odomknuta
                 oHromadnaPrehliadka.SaveAndCommit()
                 Call Fw.Win.Info.Vystraha("Revízna správa je sprístupnená pre editáciu !")
@@ -481,19 +481,19 @@ Public Class uPanelGridHromadnePrehliadky
     Private Function VratTypElektrickehoZariadeniaText(TypElektrickehoZariadenia As EnumTypCiselnika) As String
         Dim Navratovka As String
         Select Case TypElektrickehoZariadenia
-            Case EnumTypCiselnika.ElRozvod
+            Case EnumTypCiselnika.Elektrický_rozvod
                 Navratovka = "El. rozvod"
             Case EnumTypCiselnika.Bleskozvod
                 Navratovka = "Bleskozvod"
-            Case EnumTypCiselnika.Spotrebic
+            Case EnumTypCiselnika.Elektrický_spotrebič
                 Navratovka = "Spotrebič"
-            Case EnumTypCiselnika.StatickaElektrina
+            Case EnumTypCiselnika.Statická_elektrina
                 Navratovka = "Statická elektrina"
-            Case EnumTypCiselnika.Naradie
+            Case EnumTypCiselnika.Ručné_náradie
                 Navratovka = "Náradie"
-            Case EnumTypCiselnika.Slaboprud
+            Case EnumTypCiselnika.Slaboprúdové_zariadenie
                 Navratovka = "Slaboprúd"
-            Case EnumTypCiselnika.TechnologickeZariadenie
+            Case EnumTypCiselnika.Technologické_zariadenie
                 Navratovka = "Technologické zariadenie"
             ' Unknown values read the same as TechnologickeZariadenie.
             Case Else
@@ -505,23 +505,23 @@ Public Class uPanelGridHromadnePrehliadky
     Private Function VratDrtuhVtzText(DruhVtz As EnumDruhVTZ) As String
         Dim Navratovka As String
         Select Case DruhVtz
-            Case EnumDruhVTZ.DrahovyPristrojeZariadeni
+            Case EnumDruhVTZ.Dráha
                 Navratovka = "ZARIADENIA DRÁHY"
-            Case EnumDruhVTZ.ElektricZariadeni
+            Case EnumDruhVTZ.Elektrické
                 Navratovka = "ELEKTRICKÉ ZARIADENIA"
-            Case EnumDruhVTZ.HydrantovyNadzemny
+            Case EnumDruhVTZ.Hydrant
                 Navratovka = "HYDRANTY"
             Case EnumDruhVTZ.MerneNeodstranitFin
                 Navratovka = "NEZARADENÉ ZARIADENIA"
-            Case EnumDruhVTZ.PhpZdroj
+            Case EnumDruhVTZ.PHP
                 Navratovka = "PHP ZARIADENIA"
-            Case EnumDruhVTZ.PlynovyZariadeni
+            Case EnumDruhVTZ.Plynové
                 Navratovka = "PLYNOVÉ ZARIADENIA"
-            Case EnumDruhVTZ.TlakovyZariadeni
+            Case EnumDruhVTZ.Tlakové
                 Navratovka = "TLAKOVÉ ZARIADENIA"
             Case EnumDruhVTZ.ProtipozarnePrvky
                 Navratovka = "POŽIARNE UZÁVERY"
-            Case EnumDruhVTZ.ZdvihaciZariadeni
+            Case EnumDruhVTZ.Zdvíhacie
                 Navratovka = "ZDVÍHACIE ZARIADENIA"
             ' Unknown values read the same as MerneNeodstranitFin.
             Case Else

@@ -16,7 +16,7 @@ Namespace SelneRix.Win.Vtz
 Public Class EditVyberHarmonogramRevizii
 
 #Region "Vstupne premenne"
-    Private EditUnitOfWork As ObneDor.SelneRix.Data.UnitOfWorkSelneRix
+    Private EditUnitOfWork As ObneDor.EcoSun.Data.UnitOfWorkEcoSun
     Private VolanyPanel As uPanelGrid
     Private EditCollection As XPCollectionSun
     Private EditObject As XPObjectObneDor
@@ -98,7 +98,7 @@ Public Class EditVyberHarmonogramRevizii
 
         ' The name, address, web and e-mail of this organization fill the heading in columns F to
         ' J.
-        Dim lOrganizaciaKlient As tOrganizacia = DirectCast(EditUnitOfWork.AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.Global.VlastnaOrganizacia
+        Dim lOrganizaciaKlient As tOrganizacia = DirectCast(EditUnitOfWork.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
         Dim lPocetZariadeni As Integer
         Dim lSort As SortingCollection = New SortingCollection
         Dim ldoZariadenia As CriteriaOperator
@@ -315,34 +315,34 @@ Public Class EditVyberHarmonogramRevizii
 
             '--- kvôli problematickej tyve - musí byť do prepadákov vždy doplnené nové typy
             Select Case lAktZariadenie.DruhVtz
-                Case EnumDruhVTZ.tVtzZariadenieDraha
+                Case EnumDruhVTZ.Dráha
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieDraha).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieElektricke
+                Case EnumDruhVTZ.Elektrické
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieElektricke).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieHydrant
+                Case EnumDruhVTZ.Hydrant
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieHydrant).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieNezaradene
+                Case EnumDruhVTZ.Nezaradené
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieNezaradene).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadeniePHP
+                Case EnumDruhVTZ.PHP
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadeniePHP).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadeniePlynove
+                Case EnumDruhVTZ.Plynové
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadeniePlynove).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieTlakove
+                Case EnumDruhVTZ.Tlakové
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieTlakove).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzPoziarnyUzaver
+                Case EnumDruhVTZ.Uzavery
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzPoziarnyUzaver).DefiniciePrehliadok)
 
                 Case EnumDruhVTZ.tVtzZariadenieZdvihacie
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieZdvihacie).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieKalibracia
+                Case EnumDruhVTZ.Kalibrácia
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieKalibracia).DefiniciePrehliadok)
 
             End Select
@@ -409,7 +409,7 @@ Public Class EditVyberHarmonogramRevizii
                 End If
 
                 ' Column B is filled only for electric devices; other kinds leave it empty.
-                If lZariadeni.DruhVtz = EnumDruhVTZ.tVtzZariadenieElektricke Then
+                If lZariadeni.DruhVtz = EnumDruhVTZ.Elektrické Then
                     lWsh.Cells(lPocStlpcov, 1).Value = CType(lZariadeni, tVtzZariadenieElektricke).TypZariadeniaElektricke.ToString
                 End If
 
@@ -445,7 +445,7 @@ Public Class EditVyberHarmonogramRevizii
                 If lDatumPrehliadky = Nothing Then
                     lPrehliadka = Nothing
                 Else
-                    lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.SelneRix.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
+                    lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.EcoSun.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
                 End If
 
                 '--- pokiaľ neexistuje dokončená prehliadka, zoberieme aspoň nedokončenú
@@ -457,7 +457,7 @@ Public Class EditVyberHarmonogramRevizii
                     If lDatumPrehliadky = Nothing Then
                         lPrehliadka = Nothing
                     Else
-                        lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.SelneRix.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Termin = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
+                        lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.EcoSun.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Termin = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
                     End If
 
                 End If
@@ -491,11 +491,11 @@ Public Class EditVyberHarmonogramRevizii
                         ' before today it goes to column K in red.
                         If lDatumPrehliadky <= Today Then
                             Select Case lPrehliadkaDefnica.Mierka
-                                Case eMierka.Den
+                                Case eMierka.Dni
                                     lTerminKonecny = lDatumPrehliadky.AddDays(lPrehliadkaDefnica.Interval)
-                                Case eMierka.Tyzden
+                                Case eMierka.Tyzdne
                                     lTerminKonecny = lDatumPrehliadky.AddDays(lPrehliadkaDefnica.Interval * 7)
-                                Case eMierka.Mesiac
+                                Case eMierka.Mesiace
                                     lTerminKonecny = lDatumPrehliadky.AddMonths(lPrehliadkaDefnica.Interval)
                             End Select
                             If lTerminKonecny <= Today Then
@@ -532,7 +532,7 @@ Public Class EditVyberHarmonogramRevizii
                         ' 20.05. in the first year column, leaves the second empty and fills the
                         ' third.
                         Do While lDatumPrehliadky.Year < lRok
-                            If lPrehliadkaDefnica.Interval < 12 Or lPrehliadkaDefnica.Mierka <> eMierka.Mesiac Then
+                            If lPrehliadkaDefnica.Interval < 12 Or lPrehliadkaDefnica.Mierka <> eMierka.Mesiace Then
                                 lDatumPrehliadky = lDatumPrehliadky.AddYears(1)
                             Else
                                 lDatumPrehliadky = lDatumPrehliadky.AddYears(lPrehliadkaDefnica.Interval / 12)
@@ -547,7 +547,7 @@ Public Class EditVyberHarmonogramRevizii
                             ' A planned date is fine when a finished inspection of this definition
                             ' exists on or after it. A past date with no such inspection is shown
                             ' in red.
-                            lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.SelneRix.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum >= ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
+                            lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.EcoSun.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum >= ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
 
                             '-- ak dátum je neskorší ako dnešný deň alebo sa našla prehliadka, tak ok
                             If lPrehliadka Is Nothing AndAlso lDatumPrehliadky <= Today Then
@@ -622,7 +622,7 @@ Public Class EditVyberHarmonogramRevizii
         Dim lPocetRiadkov As Integer = 1
         Dim lPocStlpcov As Integer = 0
 
-        Dim lOrganizaciaKlient As tOrganizacia = DirectCast(EditUnitOfWork.AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.Global.VlastnaOrganizacia
+        Dim lOrganizaciaKlient As tOrganizacia = DirectCast(EditUnitOfWork.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
         Dim lPocetZariadeni As Integer
         Dim lSort As SortingCollection = New SortingCollection
         Dim ldoZariadenia As CriteriaOperator
@@ -886,34 +886,34 @@ Public Class EditVyberHarmonogramRevizii
 
             '--- kvôli problematickej tyve - musí byť do prepadákov vždy doplnené nové typy
             Select Case lAktZariadenie.DruhVtz
-                Case EnumDruhVTZ.tVtzZariadenieDraha
+                Case EnumDruhVTZ.Dráha
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieDraha).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieElektricke
+                Case EnumDruhVTZ.Elektrické
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieElektricke).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieHydrant
+                Case EnumDruhVTZ.Hydrant
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieHydrant).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieNezaradene
+                Case EnumDruhVTZ.Nezaradené
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieNezaradene).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadeniePHP
+                Case EnumDruhVTZ.PHP
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadeniePHP).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadeniePlynove
+                Case EnumDruhVTZ.Plynové
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadeniePlynove).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieTlakove
+                Case EnumDruhVTZ.Tlakové
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieTlakove).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzPoziarnyUzaver
+                Case EnumDruhVTZ.Uzavery
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzPoziarnyUzaver).DefiniciePrehliadok)
 
                 Case EnumDruhVTZ.tVtzZariadenieZdvihacie
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieZdvihacie).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieKalibracia
+                Case EnumDruhVTZ.Kalibrácia
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieKalibracia).DefiniciePrehliadok)
 
             End Select
@@ -964,7 +964,7 @@ Public Class EditVyberHarmonogramRevizii
                     lUmiestnenie = lUmiestnieEko
                 End If
 
-                If lZariadeni.DruhVtz = EnumDruhVTZ.tVtzZariadenieElektricke Then
+                If lZariadeni.DruhVtz = EnumDruhVTZ.Elektrické Then
                     lWsh.Cells(lPocStlpcov, 1).Value = CType(lZariadeni, tVtzZariadenieElektricke).TypZariadeniaElektricke.ToString
                 End If
 
@@ -995,7 +995,7 @@ Public Class EditVyberHarmonogramRevizii
                 If lDatumPrehliadky = Nothing Then
                     lPrehliadka = Nothing
                 Else
-                    lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.SelneRix.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
+                    lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.EcoSun.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
                 End If
 
                 '--- pokiaľ neexistuje dokončená prehliadka, zoberieme aspoň nedokončenú
@@ -1005,7 +1005,7 @@ Public Class EditVyberHarmonogramRevizii
                     If lDatumPrehliadky = Nothing Then
                         lPrehliadka = Nothing
                     Else
-                        lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.SelneRix.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Termin = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
+                        lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.EcoSun.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Termin = ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
                     End If
 
                 End If
@@ -1034,8 +1034,8 @@ Public Class EditVyberHarmonogramRevizii
                         ' months adds one year, and 12 months or more adds Interval / 12 years,
                         ' rounded to even.
                         If lDatumPrehliadky <= Today Then
-                            If lPrehliadkaDefnica.Interval < 12 Or lPrehliadkaDefnica.Mierka <> eMierka.Mesiac Then
-                                If lPrehliadkaDefnica.Mierka = eMierka.Mesiac Then
+                            If lPrehliadkaDefnica.Interval < 12 Or lPrehliadkaDefnica.Mierka <> eMierka.Mesiace Then
+                                If lPrehliadkaDefnica.Mierka = eMierka.Mesiace Then
                                     lTerminKonecny = lDatumPrehliadky.AddMonths(lPrehliadkaDefnica.Interval)
                                 Else
                                     lTerminKonecny = lDatumPrehliadky.AddYears(1)
@@ -1068,7 +1068,7 @@ Public Class EditVyberHarmonogramRevizii
                     For lRok = datumOd.Year To datumDo.Year
                         lPocetRiadkovPrehliadok = lPocStlpcov
                         '--- kvôli prehliadkam v mesačnej frekvencii
-                        If lPrehliadkaDefnica.Interval > 0 AndAlso lPrehliadkaDefnica.Interval < 12 AndAlso lPrehliadkaDefnica.Mierka = eMierka.Mesiac Then
+                        If lPrehliadkaDefnica.Interval > 0 AndAlso lPrehliadkaDefnica.Interval < 12 AndAlso lPrehliadkaDefnica.Mierka = eMierka.Mesiace Then
                             ' A step of fewer than 12 months cannot pass over a whole calendar
                             ' year, so this loop always stops inside lRok.
                             If lTerminKonecny.Year < lRok Then
@@ -1105,7 +1105,7 @@ Public Class EditVyberHarmonogramRevizii
                             '----- normálne prehliadky
 
                             Do While lDatumPrehliadky.Year < lRok
-                                If lPrehliadkaDefnica.Interval < 12 Or lPrehliadkaDefnica.Mierka <> eMierka.Mesiac Then
+                                If lPrehliadkaDefnica.Interval < 12 Or lPrehliadkaDefnica.Mierka <> eMierka.Mesiace Then
                                     lDatumPrehliadky = lDatumPrehliadky.AddYears(1)
                                 Else
                                     lDatumPrehliadky = lDatumPrehliadky.AddYears(lPrehliadkaDefnica.Interval / 12)
@@ -1115,7 +1115,7 @@ Public Class EditVyberHarmonogramRevizii
                             If lDatumPrehliadky.Year = lRok Then
                                 lWsh.Cells(lPocetRiadkovPrehliadok, 11 + lPocetPrehliadok).Value = lDatumPrehliadky.ToString("dd.MM.")
 
-                                lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.SelneRix.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum >= ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
+                                lPrehliadka = EditUnitOfWork.FindObject(Of ObneDor.EcoSun.Data.tPrehliadka)(CriteriaOperator.Parse("Zariadenie = ? AND DefiniciaPrehliadky = ? AND Dokoncene = 1 AND Datum >= ?", lAktZariadenie, lPrehliadkaDefnica, lDatumPrehliadky))
 
                                 '-- ak dátum je neskorší ako dnešný deň alebo sa našla prehliadka, tak ok
                                 If lPrehliadka Is Nothing AndAlso lDatumPrehliadky <= Today Then
