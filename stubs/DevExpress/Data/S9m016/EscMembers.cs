@@ -36,10 +36,4 @@ namespace DevExpress.XtraLayout
         public event System.EventHandler Showing;
         internal void RaiseShowing() => Showing?.Invoke(this, System.EventArgs.Empty);
     }
-
-    public partial class LayoutControlItem
-    {
-        /// <summary>Vertical alignment of the item's control in its cell (kept as set).</summary>
-        public DevExpress.Utils.VertAlignment ContentVertAlignment { get; set; }
-    }
 }
