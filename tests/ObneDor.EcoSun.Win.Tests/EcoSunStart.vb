@@ -95,18 +95,18 @@ Public NotInheritable Class EcoSunStart
     End Class
 
     ''' <summary>
-    ''' 039 MostikyWinMain under the same keys; the module window parts are not loaded by these tests, so each key
-    ''' holds 014's base bridge of the module (no windows of its own).
+    ''' 039 MostikyWinMain under the same keys: the bridges of the module window parts in the build (016 Esc, 027 Esw);
+    ''' the keys of the modules whose windows are not in the build yet hold 014's base bridge (no windows of its own).
     ''' </summary>
     Private NotInheritable Class MostikyOkien
         Inherits MostikyWinEcosun
 
         Public Shared Sub Zaregistruj()
             Dim m As New MostikyOkien()
-            m.Mostiky.Add(eAplikaciaTypEcosun.EswDll, New MostikWinEsw)
+            m.Mostiky.Add(eAplikaciaTypEcosun.EswDll, New Global.ObneDor.EcoSun.Win.Esw.MostikWinEswDll)
             m.Mostiky.Add(eAplikaciaTypEcosun.PamDll, New MostikWinPam)
             m.Mostiky.Add(eAplikaciaTypEcosun.VtzDll, New MostikWinVtz)
-            m.Mostiky.Add(eAplikaciaTypEcosun.EscDll, New MostikWinEsc)
+            m.Mostiky.Add(eAplikaciaTypEcosun.EscDll, New Global.ObneDor.EcoSun.Win.Esc.MostikWinEscDll)
             m.Mostiky.Add(eAplikaciaTypEcosun.PuDll, New MostikWinPu)
             m.Mostiky.Add(eAplikaciaTypEcosun.JuDll, New MostikWinJu)
             m.Mostiky.Add(eAplikaciaTypEcosun.FenrevelDll, New MostikWinFenrevel)
