@@ -29,9 +29,9 @@ Public Class EditUctZavDetail
 
         Me.BindXpoTextEdit(Me.BButtonEditUcet, "Definicia.Ucet")
         Me.BindXpoTextEdit(Me.BCalcEditOdRiadku, "Definicia.OdCislaRiadku")
-        Me.BCalcEditOdRiadku.NastavZaokruhlenie()
+        Me.BCalcEditOdRiadku.NastavZaokruhlenie(eZaokruhlenie.Jednotky)
         Me.BindXpoTextEdit(Me.BCalcEditDoRiadku, "Definicia.DoCislaRiadku")
-        Me.BCalcEditDoRiadku.NastavZaokruhlenie()
+        Me.BCalcEditDoRiadku.NastavZaokruhlenie(eZaokruhlenie.Jednotky)
         Me.BindXpoLookupView(Me.BLookUpEditHS,
                 "Cislo",
                 Me.GetView(Of Data.tHS)(),

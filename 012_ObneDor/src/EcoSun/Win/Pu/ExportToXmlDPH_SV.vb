@@ -46,7 +46,7 @@ Namespace EcoSun.Win.Pu
             Dim bodyFileName As String = String.Empty
 
             Select Case lSuhrnnyVykaz.VerziaSV
-                Case eVerziaSV.SV_2020
+                Case eVerziaSV.PlatnyOd_2014_10
                     bodyFileName = "DPHSuhrnnyVykaz2020"
                     InicializujParametre("DPHDP", tempUserDirectory, bodyFileName & ".xml", bodyFileName & ".xsd", bodyFileName & ".xml", bodyFileName & ".xsd", lAke, lNeprepisuj)
 

@@ -45,7 +45,7 @@ Public Class TlacakPohybyBankUcet
     End Function
 
     Public Overrides Sub ChcemPridatVlastne()
-        If Me.oTlacakTree.TypStav = eTypStav.eTyp Then
+        If Me.oTlacakTree.TypStav = eTypStav.MaVlastne Then
             Select Case Me.oTlacakTree.ParentIndex
                 Case 213
                     Me.PridajVlastne(Me.oTlacakTree, "RPT_PU_PohybyBankUctu")
@@ -126,10 +126,10 @@ Public Class TlacakPohybyBankUcet
     Private Function DajPorusenePravidla() As List(Of String)
         Dim result As List(Of String) = New List(Of String)
 
-        If Me.EditDatumOd.EditValue < Konstanty.MsSqlMinDate Then
+        If Me.EditDatumOd.EditValue < Fw.Data.Konstanty.MsSqlMinDate Then
             result.Add("Dátum Od nesmie byť menší ako 1.1.1753")
         End If
-        If Me.EditDatumDo.EditValue < Konstanty.MsSqlMinDate Then
+        If Me.EditDatumDo.EditValue < Fw.Data.Konstanty.MsSqlMinDate Then
             result.Add("Dátum Do nesmie byť menší ako 1.1.1753")
         End If
 

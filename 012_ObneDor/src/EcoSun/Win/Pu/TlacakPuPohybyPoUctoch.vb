@@ -90,7 +90,7 @@ Public Class TlacakPuPohybyPoUctoch
     End Function
 
     Public Overrides Sub ChcemPridatVlastne()
-        If oTlacakTree.TypStav = eTypStav.Grupa Then
+        If oTlacakTree.TypStav = eTypStav.MaVlastne Then
 
             Select Case oTlacakTree.ParentIndex
 
@@ -285,7 +285,7 @@ Public Class TlacakPuPohybyPoUctoch
         Dim lTypDokladu = VybranyTypDokladu()
         ' Any choice other than Vsetky restricts the lines to documents whose PV equals the
         ' selected value.
-        If lTypDokladu <> ePoklPohyb.Vsetky Then
+        If lTypDokladu <> ePoklPohyb.Nič Then
             lPridajWhere.Invoke("PokladnaDoklad.PV = ?", CInt(lTypDokladu))
         End If
 

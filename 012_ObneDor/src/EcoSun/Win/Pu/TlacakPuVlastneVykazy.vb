@@ -69,7 +69,7 @@ Public Class TlacakPuVlastneVykazy
     Public Overrides Sub ChcemPridatVlastne()
         Dim lNazovrptString As String
         ' Custom copies are registered only for items in the StavVlastnostipolozky state.
-        If oTlacakTree.TypStav = eTypStav.StavVlastnostipolozky Then
+        If oTlacakTree.TypStav = eTypStav.MaVlastne Then
             Select Case oTlacakTree.ParentIndex
                 Case 670
                     lNazovrptString = "RPT_PU_VlastnyVykazSysaren"

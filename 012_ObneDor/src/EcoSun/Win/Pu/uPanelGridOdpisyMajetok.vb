@@ -207,7 +207,7 @@ Public Class uPanelGridOdpisyMajetok
         ' Nothing means no row is selected or focused, and nothing is changed.
         If selectedRows Is Nothing Then Return
         If Not Info.Yn("Zrušiť na označených záznamoch príznak manuálne zadaného odpisu?") Then Return
-        For Each handle In selectedRows
+        For Each handle As Integer In selectedRows
             If MesacneOdpisy Then
                 CType(GridView.GetRow(handle), tOdpisMesacnyMajetok).ManualnyUctovny = False
             Else

@@ -42,7 +42,7 @@ Public Class GridUctZavVykaz
         Dim lUoW As New UnitOfWorkSelneRix(AplikaciaData)
         ' Approved statements are listed, and so are statements whose definition has no kind set.
         Dim lXPServerCollectionSource As New XPServerCollectionSourceSun(lUoW, GetType(tUctZavVykaz),
-            CriteriaOperator.Parse("Definicia.DruhVykazu = ? or isnull(Definicia.DruhVykazu)", eDruhVykazu.Schvaleny), False)
+            CriteriaOperator.Parse("Definicia.DruhVykazu = ? or isnull(Definicia.DruhVykazu)", eDruhVykazu.UctZav), False)
 
         UPanelGridVykaz.InitAsParent(lXPServerCollectionSource, GetType(EditUctZav), AplikaciaWin, False, False)
 
@@ -101,7 +101,7 @@ Public Class GridUctZavVykaz
     End Sub
 
     Private Sub GridHlavnaKniha_Activated(sender As Object, e As EventArgs) Handles Me.Activated
-        SpolFunPU.KontrolaHkVociDenniku(AplikaciaDataSelneRix, Nothing)
+        SpolFunPU.KontrolaHkVociDenniku(Me.AplikaciaDataEcoSun, Nothing)
     End Sub
 End Class
 End Namespace
