@@ -201,7 +201,7 @@ Namespace EcoSun.Win.Pu
             BCs16r01s02.SetFormat("### ### ##0.00")
 
             BindXpoTextEdit(Me.BCs16r01s03, NameOf(tDanovePriznanieVykazBase.S16r01s03))
-            CalvoBex.SetFormat("### ### ##0.00")
+            BCs16r01s03.SetFormat("### ### ##0.00")
 
             BindXpoTextEdit(Me.BCs16r01s04, NameOf(tDanovePriznanieVykazBase.S16r01s04))
             BCs16r01s04.SetFormat("### ### ##0.00")

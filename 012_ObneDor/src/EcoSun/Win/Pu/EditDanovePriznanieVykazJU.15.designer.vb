@@ -37,7 +37,7 @@ Partial Public Class EditDanovePriznanieVykazJU
         CType(BCs16r04s03.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(BCs16r03s03.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(BCs16r02s03.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(CalvoBex.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(BCs16r01s03.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(BCs16R12.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(BCs16R11.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(BCs16R10s04.Properties, System.ComponentModel.ISupportInitialize).EndInit()

@@ -15,7 +15,7 @@ Partial Public Class EditDanovePriznanieVykazJU
         CType(BCs16r04s03.Properties, ComponentModel.ISupportInitialize).BeginInit()
         CType(BCs16r03s03.Properties, ComponentModel.ISupportInitialize).BeginInit()
         CType(BCs16r02s03.Properties, ComponentModel.ISupportInitialize).BeginInit()
-        CType(CalvoBex.Properties, ComponentModel.ISupportInitialize).BeginInit()
+        CType(BCs16r01s03.Properties, ComponentModel.ISupportInitialize).BeginInit()
         CType(BCs16R12.Properties, ComponentModel.ISupportInitialize).BeginInit()
         CType(BCs16R11.Properties, ComponentModel.ISupportInitialize).BeginInit()
         CType(BCs16R10s04.Properties, ComponentModel.ISupportInitialize).BeginInit()

@@ -321,13 +321,13 @@ Partial Public Class EditDanovePriznanieVykazJU
     ''' </summary>
     Private Sub EditUctZav_BeforeEditObjectSave() Handles Me.BeforeEditObjectSave
         If BChs13ziadamUcet.Checked = True Then
-            EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.ZiadamPrevodom
+            EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Na_účet
         ElseIf BChs13ziadamPoukazkou.Checked = True Then
-            EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.ZiadamPoukazkou
+            EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Poštovou_poukážkou
         ElseIf BCs13ZiadamUcetZahranicny.Checked = True Then
-            EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.ZiadamVratitNaUcetStrOsoby
+            EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Na_účet_v_zahranici
         Else
-            EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Neurcene
+            EditObjectDP.S13sposobPlatby = ObneDor.EcoSun.Data.eDpfoSposobPlatby.Nič
         End If
 
         ' With no box checked the return type falls back to RadnePriznanie, the same value the

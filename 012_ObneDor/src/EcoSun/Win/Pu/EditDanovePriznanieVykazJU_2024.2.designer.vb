@@ -68,7 +68,7 @@ Partial Class EditDanovePriznanieVykazJU_2024
         CType(BCs16r04s03.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(BCs16r03s03.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(BCs16r02s03.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(CalvoBex.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(BCs16r01s03.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(BCs16R12.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(BCs16R11.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(BCs16R10s04.Properties, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -86,7 +86,7 @@ Public Class FormGenerovanieUctDavkyOprPol
             ' Attached for this run only and removed right after, so repeated clicks never attach
             ' the progress handler twice.
             AddHandler gdo.Priebeh, AddressOf AplikaciaWin.AktualizujProgress
-            gdo.RozsahGenerovania = eRozsahGener.lib_none
+            gdo.RozsahGenerovania = eRozsahGener.RozsahDatumov
             gdo.OpravnePolozky = True
             gdo.Zapis = zapis
             gdo.GenerovanieUctovnejDavky()
