@@ -133,13 +133,13 @@ Partial Public Class EditDanovePriznanieVykazJU_2025
         ' If more than one option is checked, the first match wins: domestic account, then
         ' voucher, then foreign account. With none checked, SpravanePoziadavky is stored.
         If BChs13ziadamUcet.Checked Then
-            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.UctomInak
+            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Na_účet
         ElseIf BChs13ziadamPoukazkou.Checked Then
-            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.PoukazkaInak
+            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Poštovou_poukážkou
         ElseIf BCs13ZiadamUcetZahranicny.Checked Then
             EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Na_účet_v_zahranici
         Else
-            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.SpravanePoziadavky
+            EditObjectDP.S13sposobPlatby = eDpfoSposobPlatby.Nič
         End If
         ' If no return type is checked, the return is stored as a regular DPFO, the same as when
         ' the regular box is checked. A corrective return takes precedence over a supplementary

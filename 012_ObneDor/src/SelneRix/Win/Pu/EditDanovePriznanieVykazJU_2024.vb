@@ -52,7 +52,6 @@ Partial Public Class EditDanovePriznanieVykazJU_2024
 
     End Sub
 #End Region
-    Dim napocet As Boolean = False
 #Region "DataBinding"
     ''' <summary>
     ''' Inicializácia vlastností (DataBind, PopupFormats,...)
