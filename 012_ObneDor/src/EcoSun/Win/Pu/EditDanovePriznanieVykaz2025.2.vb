@@ -83,7 +83,7 @@ Partial Public Class EditDanovePriznanieVykaz2025
 		If CType(EditObject, tDanovePriznanieVykaz).VratitPreplatok = True Then
 			BChs13ziadamPreplatok.Checked = True
 			' Any payment method other than PoukazkouNaUcet shows the account option as chosen.
-			If CType(EditObject, tDanovePriznanieVykaz).S13sposobPlatby = eDppoSposobPlatby.PoukazkouNaUcet Then
+			If CType(EditObject, tDanovePriznanieVykaz).S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou Then
 				BChs13ziadamPoukazkou.Checked = True
 				BChs13ziadamUcet.Checked = False
 			Else

@@ -75,7 +75,7 @@ Partial Public Class EditDanovePriznanieVykaz2025
             BChs13ziadamUcet.Checked = True
             BChs13ziadamPoukazkou.Checked = False
         Else
-            If EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.PoukazkouUcet Then
+            If EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou Then
                 BChs13ziadamUcet.Checked = False
                 BChs13ziadamPoukazkou.Checked = True
             Else

@@ -22,7 +22,7 @@ Partial Public Class EditDanovePriznanieVykaz2025
         ElseIf BChs13ziadamPoukazkou.Checked = True Then
             EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou
         Else
-            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Hotovost
+            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Nič
         End If
 
         If BCheckEditDruhDP1.Checked = True Then

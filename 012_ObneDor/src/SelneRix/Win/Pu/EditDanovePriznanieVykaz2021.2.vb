@@ -13,7 +13,6 @@ Namespace EcoSun.Win.Pu
 Partial Public Class EditDanovePriznanieVykaz2021
     Inherits Fw.Win._frmEditDetail
 
-    Private napocet As Boolean
 
     ''' <summary>
     ''' The two refund check boxes are turned into S13sposobPlatby in the BeforeEditObjectSave
@@ -212,11 +211,11 @@ Partial Public Class EditDanovePriznanieVykaz2021
     ''' </summary>
     Private Sub EditUctZav_BeforeEditObjectSave() Handles Me.BeforeEditObjectSave
         If BChs13ziadamUcet.Checked Then
-            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.UZU
+            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Na_účet
         ElseIf BChs13ziadamPoukazkou.Checked Then
-            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Pouk
+            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou
         Else
-            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Nez
+            EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Nič
         End If
     End Sub
 

@@ -149,7 +149,6 @@ Partial Class EditDanovePriznanieVykaz2025
     Public WithEvents BChs01_uplatnujemPar17 As Fw.Win.bCheckEdit
 
     Dim dtObdobia As DataTable
-    Dim napocet As Boolean
 
 End Class
 End Namespace
