@@ -22,7 +22,7 @@ Public Class GridPenaznyDennikDoklad
 
         ' Set after InitializeComponent, because the designer resets DC_Postfix to an empty
         ' string. The item panel below gets the same postfix.
-        UPanelGridPokDok.DC_Postfix = NameOf(KnihaTyp.Dennik)
+        UPanelGridPokDok.DC_Postfix = "Dennik"
 
 
     End Sub
@@ -48,7 +48,7 @@ Public Class GridPenaznyDennikDoklad
 
             UPanelGridPokDokPol = New uPanelGridPenaznyDennik
             page.AddPanel(UPanelGridPokDokPol, LayNew)
-            UPanelGridPokDokPol.DC_Postfix = NameOf(KnihaTyp.Dennik)
+            UPanelGridPokDokPol.DC_Postfix = "Dennik"
             UPanelGridPokDokPol.RezimPol = True
 
             ' Shows the Polozky of the row selected in the document grid above.
@@ -65,7 +65,7 @@ Public Class GridPenaznyDennikDoklad
 
             Dim UPanelPoznamka = New RTFpanel
             page.AddUserControl(UPanelPoznamka, Nothing)
-            UPanelPoznamka.InitAsGridChild(UPanelGridPokDok, PDCol, NameOf(Nakup.Poznamka), AplikaciaWin)
+            UPanelPoznamka.InitAsGridChild(UPanelGridPokDok, PDCol, NameOf(tPenaznyDennikDoklad.Poznamka), AplikaciaWin)
 
 
         ElseIf page Is tabPrilohy Then

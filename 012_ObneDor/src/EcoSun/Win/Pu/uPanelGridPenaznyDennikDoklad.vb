@@ -666,7 +666,7 @@ Public Class uPanelGridPenaznyDennikDoklad
         ' own caption.
         Dim form As New Fw.Win.FormVyberZGridu(oAplikaciaWin, CType(GridView.GridControl, Control).FindForm, "Hromadný prepočet zaradenia do stĺpcov PD", "OK", False, False, False, False, eTypVyberu.AktualnyZaznam)
         form.BLookUpEditTypVyberu.PridajItem(eTypVyberu.VsetkyZaznamy)
-        form.BLookUpEditTypVyberu.PremenujItem({eTypVyberu.VsetkyZaznamy}, "Všetky záznamy")
+        form.BLookUpEditTypVyberu.PremenujItem({eTypVyberu.VsetkyZaznamy}, {"Všetky záznamy"})
 
         If form.ShowDialog = System.Windows.Forms.DialogResult.Cancel Then
             Exit Sub
