@@ -36,7 +36,7 @@ Public Class FormGenerDokladKK
         ' button.
         SpolFun.BindXpoTextEdit(BCalcEditKK, NameOf(tNastaveniaEcoSunGlobalRocna.KoeficientKoncorocny), NastaveniaROk, NastaveniaROk, False)
 
-        SpolFun.BindXpoLookupView(BLookUpEditDruhKK, NameOf(tSaldoPol.Druh), DataSpolFun.GetView(Of tDruhUctDokladu)(uow, Nothing, Nothing), _frmEditDetail.BindProperty("KoeficientDruhDokladu"),
+        SpolFun.BindXpoLookupView(BLookUpEditDruhKK, NameOf(tDruhUctDokladu.Druh), DataSpolFun.GetView(Of tDruhUctDokladu)(uow, Nothing, Nothing), _frmEditDetail.BindProperty("KoeficientDruhDokladu"),
                                    {tDruhUctDokladu.Fields.Druh.PropertyName, tDruhUctDokladu.Fields.Nazov.PropertyName}, Nastavenia, 0, -1, "EditValueObject")
         SpolFun.BindXpoLookupView(BLookUpEditUcetVynosKK, NameOf(tSaldoPol.Ucet), DataSpolFun.GetView(Of tUcetAnalytika)(uow, DataSpolfunEcoSun.DajCriteriaAnalytUcet(), Nothing),
                                   _frmEditDetail.BindProperty("KoeficientUcetVynosovy"), {"Ucet", "Nazov"}, Nastavenia, 0, -1, "EditValueObject")
@@ -126,7 +126,7 @@ Public Class FormGenerDokladKK
 
         ' Same year-end rule as in the constructor, so the batch date matches the date shown.
         If uow.AplikaciaData.ROT.AppRok.JeKalendarny Then
-            gdo.DatumOd = New Date(uow.AplikaciaData.DajRok(uow.AplikaciaData.Rok), 12, 31)
+            gdo.DatumOd = New Date(CInt(uow.AplikaciaData.Rok), 12, 31)
         Else
             gdo.DatumOd = uow.AplikaciaData.ROT.AppRok.RokuKoniec
         End If
