@@ -48,8 +48,8 @@ Public Class GridMelvavelOsoba
 
     Private Sub NastartujKategorie()
         ' Uses controls created by InitializeComponent, so it must run after it.
-        uPanelGridOsoby.lObjektKategorie = New ObjektKategorie("Osoba.CeleMeno", "Osoba", uPanelGridOsoby, CType(Me, bXtraForm), LayoutControlItem7, BLayoutControl1)
-        DirectCast(uPanelGridOsoby.lObjektKategorie, ObjektKategorie).NajdiKategoriaStrom()
+        uPanelGridOsoby.ObjektKategorieHelper = New ObjektKategorie("Osoba.CeleMeno", "Osoba", uPanelGridOsoby, CType(Me, bXtraForm), LayoutControlItem7, BLayoutControl1)
+        DirectCast(uPanelGridOsoby.ObjektKategorieHelper, ObjektKategorie).NajdiKategoriaStrom()
     End Sub
 
     ''' <summary>
@@ -103,8 +103,8 @@ Public Class GridMelvavelOsoba
             PanelGridPrilohy.InitAsChildPanel(uPanelGridOsoby, "Prilohy", Nothing, AplikaciaWin, False, False)
 
             ' Categories are applied only after the parent and all child panels are initialised.
-            DirectCast(uPanelGridOsoby.lObjektKategorie, ObjektKategorie).PoLoade(12)
-            DirectCast(uPanelGridOsoby.lObjektKategorie, ObjektKategorie).ZobrazKategoriaStrom(True)
+            DirectCast(uPanelGridOsoby.ObjektKategorieHelper, ObjektKategorie).PoLoade()
+            DirectCast(uPanelGridOsoby.ObjektKategorieHelper, ObjektKategorie).ZobrazKategoriaStrom(True)
 
             System.Windows.Forms.Cursor.Current = tKurzor
 

@@ -53,7 +53,7 @@ Public Class uPanelInfoParametre
         lXPCollectionSunVierovyznanie = New XPCollectionSun(EditUnitOfWork, GetType(tVierovyznanie))
         lXPCollectionSunZamestnavatelia = New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tZamestnavatelia))
         ' Record keepers and priests are both tMelvavelOsoba rows, told apart only by TypOsoby.
-        lServerCollectionZapisal = New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tMelvavelOsoba), CriteriaOperator.Parse(" TypOsoby = ?", EnumKnaz.Zapisal))
+        lServerCollectionZapisal = New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tMelvavelOsoba), CriteriaOperator.Parse(" TypOsoby = ?", EnumKnaz.Zamestnanec))
         lServerCollectionKnazi = New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tMelvavelOsoba), CriteriaOperator.Parse(" TypOsoby = ?", EnumKnaz.Kňaz))
         ' Leaves out the edited person, so that person never appears among their own choices.
         VolneOsoby = New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tMelvavelOsoba), CriteriaOperator.Parse("Oid <> ?", oidOsoby))

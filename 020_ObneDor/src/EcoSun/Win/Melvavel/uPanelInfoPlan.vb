@@ -30,7 +30,7 @@ Public Class uPanelInfoPlan
         BTimeEditKoniec.Properties.Mask.EditMask = "t"
 
         ' Ak je otvoreny z rodica vypneme potvrdzovacie tlacitko
-        If lofrmEditDetail.EDP.VolalRodic Then
+        If lofrmEditDetail.EditParametre.VolalRodic Then
             ' The plan editor opened by this button gets VolalRodic True, so its own button is
             ' disabled.
             BSimpleButtonDalsiKrok.Enabled = False

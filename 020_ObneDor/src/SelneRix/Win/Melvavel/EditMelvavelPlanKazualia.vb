@@ -26,7 +26,7 @@ Partial Public Class EditMelvavelPlanKazualia
     ''' from that record.
     ''' </summary>
     Private Sub BSimpleButtonDalsiKrok_Click(sender As Object, e As EventArgs) Handles BSimpleButtonDalsiKrok.Click
-        If EditPlanKazualia.TypKazualie = EnumTypPlanKazualie.NeurčénýTypKazuálie Then
+        If EditPlanKazualia.TypKazualie = EnumTypPlanKazualie.Iné Then
             Info.Vystraha("Vyberte si typ kazuálie.")
             Return
         End If
@@ -266,7 +266,7 @@ Partial Public Class EditMelvavelPlanKazualia
 
 
                 Select Case EditPlanKazualia.TypKazualie
-                    Case EnumTypPlanKazualie.NeurčénýTypKazuálie
+                    Case EnumTypPlanKazualie.Iné
                         nov = control.Storage.Appointments.Labels.GetById(0)
                         Exit Select
                     Case EnumTypPlanKazualie.Krst

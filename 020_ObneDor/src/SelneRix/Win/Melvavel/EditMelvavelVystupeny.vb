@@ -9,7 +9,7 @@ Public Class EditMelvavelVystupeny
     ''' <summary>
     ''' Casts EditObject, so the form expects a tMelvavelVystupeny as its edit object.
     ''' </summary>
-    Public ReadOnly Property EditObjectEcmvystupeny() As data.Melvavel.tMelvavelVystupeny
+    Public ReadOnly Property EditObjectEcmvystupeny() As tMelvavelVystupeny
         Get
             Return EditObject
         End Get

@@ -102,7 +102,7 @@ Partial Public Class EditMelvavelZbierka
         If EditObjectMelvavelZbierka.CirkZbor IsNot Nothing Then
             ' Selects church members of the chosen congregation who are not of type Kazatel and
             ' not deceased. The parameters fill the question marks in order.
-            tCriteria = CriteriaOperator.Parse("ClenCirkvi=true and CirkZbor = ? and TypOsoby <> ? And Zosnuly = ?", EditObjectMelvavelZbierka.CirkZbor, tMelvavelOsoba.EnumKnaz.Kazatel, False)
+            tCriteria = CriteriaOperator.Parse("ClenCirkvi=true and CirkZbor = ? and TypOsoby <> ? And Zosnuly = ?", EditObjectMelvavelZbierka.CirkZbor, tMelvavelOsoba.EnumKnaz.Kňaz, False)
         Else
             Info.Oznam("Zadajte cirkevny zbor")
             Exit Sub
@@ -211,7 +211,6 @@ Partial Public Class EditMelvavelZbierka
 
     Public Delegate Sub InformujEventHandler(ByVal info1 As String, ByVal info2 As String, ByVal info3 As String, ByVal infoValue As Integer, ByVal Cancel As Boolean, ByVal Progress2 As Boolean)
 
-    Public Event Informuj As InformujEventHandler
 
     ''' <summary>
     ''' Removes the handler added in InitProperties, so the form no longer reports progress after it

@@ -92,7 +92,7 @@ Public Class MelvavelImport
         End If
 
 
-        Dim lImportEcmzXls As New ImportEcmzXls(CType(AplikaciaWin.AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix), oFileName)
+        Dim lImportEcmzXls As New ImportEcmzXls(CType(AplikaciaWin.AplikaciaData, AplikaciaDataSelnerix), oFileName)
         lImportEcmzXls.ImportXLS(oTypMelvavelExcelImportu, lCestaMelvavelXls)
         ' This is public, so the caller can read which file was imported.
         oFileName = lImportEcmzXls.oFileName

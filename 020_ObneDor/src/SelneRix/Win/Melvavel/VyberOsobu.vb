@@ -29,7 +29,7 @@ Public Class VyberOsobu
     Private oTypKazualie As EnumTypKazualie
     Private EditUnitOfWork As UnitOfWorkSelneRix
 
-    Public Sub New(ByVal lapliwin As Fw.Win.AplikaciaWin, ByVal uow As SelneRix.Data.UnitOfWorkSelneRix, ByVal lTypKazualie As EnumTypKazualie)
+    Public Sub New(ByVal lapliwin As Fw.Win.AplikaciaWin, ByVal uow As UnitOfWorkSelneRix, ByVal lTypKazualie As EnumTypKazualie)
         MyBase.New(lapliwin)
         InitializeComponent()
         EditUnitOfWork = uow
@@ -57,7 +57,7 @@ Public Class VyberOsobu
                 lrCriteria = CriteriaOperator.Parse("ClenCirkvi = True ")
         End Select
 
-        Dim oCollectionSource As New XPServerCollectionSourceSun(EditUnitOfWork, GetType(Data.Melvavel.tMelvavelOsoba), lrCriteria)
+        Dim oCollectionSource As New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tMelvavelOsoba), lrCriteria)
 
         Fw.Win.SpolFun.BindImageComboBoxEditEnum(BEnumGridLookUpEditTypKazualie, GetType(EnumTypPlanKazualie), Nothing, Nothing)
         Fw.Win.SpolFun.BindSearchLookUpEdit(BSearchLookUpEditXnoDieta, "CeleMeno", oCollectionSource, "", New String() {"Priezvisko", "Meno", "DatumNarodenia", "PostovaAdresa.CelaAdresa"}, Nothing, 0, "")

@@ -41,7 +41,7 @@ Public Class uPanelGridMelvavelOsoby
 
     Private Sub lPredEditFormShow(ByVal EditFormular As Fw.Win._frmEditDetail) Handles Me.PredEditFormShow
         If EditFormular.EditMod = Fw.Win.EditMod.EM_NEW Then
-            Dim lZaloha = CType(EditFormular.EditObject, Data.Melvavel.tMelvavelOsoba)
+            Dim lZaloha = CType(EditFormular.EditObject, tMelvavelOsoba)
 
             ' Only new records take the panel's membership flag; editing an existing person leaves
             ' ClenCirkvi as stored.
@@ -103,7 +103,7 @@ Public Class uPanelGridMelvavelOsoby
     End Sub
 
     Private Sub uPanelGridMelvavelOsoby_PredEditForm(EditMod As Fw.Win.EditMod, ByRef nespusti As Boolean) Handles Me.PredEditForm
-        Dim lpocet As Integer = CInt(Uow.Evaluate(Of Data.Melvavel.tMelvavelOsoba)(New AggregateOperand("", Aggregate.Count), Nothing))
+        Dim lpocet As Integer = CInt(Uow.Evaluate(Of tMelvavelOsoba)(New AggregateOperand("", Aggregate.Count), Nothing))
     End Sub
 End Class
 End Namespace
