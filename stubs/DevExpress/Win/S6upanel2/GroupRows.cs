@@ -11,7 +11,7 @@ namespace DevExpress.XtraGrid.Views.Base
 
 namespace DevExpress.XtraGrid.Views.Grid
 {
-    public enum GroupDrawMode { Default, Standard, Office2003, Office }
+    public enum GroupDrawMode { Default, Standard, Office2003, Office, Text }
     public enum GridEditingMode { Default, Inplace, EditForm, EditFormInplace, EditFormInplaceHideCurrentRow }
 
     public partial class GridOptionsView

@@ -267,7 +267,7 @@ Partial Class EditCisDefPrehliadky
         Me.UPanelGridNahradenePrehliadky1.filteringUIContext = Nothing
         Me.UPanelGridNahradenePrehliadky1.FormatColumnsDict = Nothing
         Me.UPanelGridNahradenePrehliadky1.GridID = Nothing
-        Me.UPanelGridNahradenePrehliadky1.GridStatusBar = Fw.Win.uPanelGrid.TypeGridStatusBar.Pocty
+        Me.UPanelGridNahradenePrehliadky1.GridStatusBar = Fw.Win.GridStatusBarItems.Zobrazit
         Me.UPanelGridNahradenePrehliadky1.IsLinqDatasource = False
         Me.UPanelGridNahradenePrehliadky1.jePrezeraciMod = False
         Me.UPanelGridNahradenePrehliadky1.LinqIFSource = Nothing

@@ -33,7 +33,7 @@ Public Class EditCisDefPrehliadky
 
         ' Vtz lists every group and inspection type. Any other kind filters both lists by the
         ' record's DruhVtz as it is at load time.
-        If CType(Me.EditObject, tCisDefiniciePrehliadky).DruhVtz = EnumDruhVTZ.Vtz Then
+        If CType(Me.EditObject, tCisDefiniciePrehliadky).DruhVtz = EnumDruhVTZ.VSETKY Then
             Me.BindXpoLookup(BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, New XPCollectionSun(Me.EditUnitOfWork, GetType(tSkupinaVtz)), "SkupinaVtz!", tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName)
 
             Me.BindXpoLookup(BLookUpEditXnoDruhPrehliadky, tDruhPrehliadky.Fields.Nazov.PropertyName, New XPCollectionSun(Me.EditUnitOfWork, GetType(tDruhPrehliadky)), "DruhPrehliadky!", tDruhPrehliadky.Fields.Nazov.PropertyName)

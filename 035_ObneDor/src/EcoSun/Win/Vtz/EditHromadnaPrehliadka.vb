@@ -86,12 +86,12 @@ Public Class EditHromadnaPrehliadka
         ' Child reports are committed at once, but the group's own state changes only in the edit
         ' object and is saved with the form.
         For Each ovtzPres As tPrehliadka In EditObjectHromadnaPrehliadka.Prehliadky
-            If ovtzPres.StavReviznejSpravy = EnumStavReviznejSpravy.Schvalena Then
+            If ovtzPres.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
                 ovtzPres.StavReviznejSpravy = EnumStavReviznejSpravy.Otvorená
                 ovtzPres.SaveAndCommit()
             End If
         Next
-        If EditObjectHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Schvalena Then
+        If EditObjectHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
             EditObjectHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Otvorená
             Info.Vystraha("Revízna správa je sprístupnená pre editáciu !")
         End If

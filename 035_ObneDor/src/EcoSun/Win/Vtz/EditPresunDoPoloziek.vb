@@ -182,7 +182,7 @@ Public Class EditPresunDoPoloziek
 
         If oStavZariadenia Is Nothing Then
             oStavZariadenia = New tStavZariadenia(EditUnitOfWork)
-            oStavZariadenia.PoradieRiadku = Poradie
+            oStavZariadenia.iPoradieRiadku = Poradie
             oStavZariadenia.Nazov = "Presunuté do položiek"
             oStavZariadenia.Save()
         End If

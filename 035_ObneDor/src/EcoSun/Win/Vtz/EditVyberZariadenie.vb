@@ -67,7 +67,7 @@ Public Class EditVyberZariadenie
             If objekt.GetType = GetType(tVtzPolozkaZariadenia) Then
                 StarePolozka = CType(objekt, tVtzPolozkaZariadenia)
                 ' The cast fails unless equipment of this kind is a tVtzZariadenieElektricke.
-                If Zariadenie.DruhVtz = EnumDruhVTZ.ElektrickeVykonavajkuKom Then
+                If Zariadenie.DruhVtz = EnumDruhVTZ.Elektrické Then
                     StarePolozka.ZariadenieElektricke = CType(Zariadenie, tVtzZariadenieElektricke)
                 End If
                 StarePolozka.Zariadenie = Zariadenie

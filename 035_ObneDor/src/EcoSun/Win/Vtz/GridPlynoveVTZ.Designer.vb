@@ -209,7 +209,7 @@ Partial Class GridPlynoveVTZ
         Me.UPanelGridZariadeniePlynove.filteringUIContext = Nothing
         Me.UPanelGridZariadeniePlynove.FormatColumnsDict = Nothing
         Me.UPanelGridZariadeniePlynove.GridID = Nothing
-        Me.UPanelGridZariadeniePlynove.GridStatusBar = Global.ObneDor.Fw.Win.uPanelGrid.enuStatusBar.NeviemCoBude
+        Me.UPanelGridZariadeniePlynove.GridStatusBar = Global.ObneDor.Fw.Win.GridStatusBarItems.Standard
         Me.UPanelGridZariadeniePlynove.IsLinqDatasource = False
         Me.UPanelGridZariadeniePlynove.jePrezeraciMod = False
         Me.UPanelGridZariadeniePlynove.LinqIFSource = Nothing

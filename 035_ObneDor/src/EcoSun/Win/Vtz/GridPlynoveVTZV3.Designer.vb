@@ -236,7 +236,7 @@ Partial Class GridPlynoveVTZV3
         Me.UPanelGridZariadeniePlynove.filteringUIContext = Nothing
         Me.UPanelGridZariadeniePlynove.FormatColumnsDict = Nothing
         Me.UPanelGridZariadeniePlynove.GridID = Nothing
-        Me.UPanelGridZariadeniePlynove.GridStatusBar = Fw.Win.BindingNavigator.GridStatusBarEnum.Defaultne
+        Me.UPanelGridZariadeniePlynove.GridStatusBar = Fw.Win.GridStatusBarItems.Standard
         Me.UPanelGridZariadeniePlynove.IsLinqDatasource = False
         Me.UPanelGridZariadeniePlynove.jePrezeraciMod = False
         Me.UPanelGridZariadeniePlynove.KontrolovatChybneSumare = False

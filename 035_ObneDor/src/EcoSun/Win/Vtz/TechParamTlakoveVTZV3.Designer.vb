@@ -107,7 +107,7 @@ Partial Class TechParamTlakoveVTZV3
         Me.UPanelGridTechnickeParametre1.filteringUIContext = Nothing
         Me.UPanelGridTechnickeParametre1.FormatColumnsDict = Nothing
         Me.UPanelGridTechnickeParametre1.GridID = Nothing
-        Me.UPanelGridTechnickeParametre1.GridStatusBar = ObneDor.Fw.Win.GridStatusBarVisibility.Skry
+        Me.UPanelGridTechnickeParametre1.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Skryt
         Me.UPanelGridTechnickeParametre1.IsLinqDatasource = False
         Me.UPanelGridTechnickeParametre1.jePrezeraciMod = False
         Me.UPanelGridTechnickeParametre1.KontrolovatChybneSumare = False
