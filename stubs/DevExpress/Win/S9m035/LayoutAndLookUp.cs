@@ -7,7 +7,12 @@ namespace DevExpress.XtraLayout.Utils
     public class BaseItemCollection
     {
         /// <summary>Adds the items to the group whose collection this is.</summary>
-        public void AddRange(BaseLayoutItem[] items) { foreach (var i in items) ((LayoutGroupItemCollection)this).Add(i); }
+        public void AddRange(BaseLayoutItem[] items)
+        {
+            // n035: a tabbed group's pages are cast to this base as well (EditPoziarnyUzaver's designer)
+            if (this is TabbedGroupPageCollection pages) { foreach (var i in items) pages.Add((LayoutGroup)i); return; }
+            foreach (var i in items) ((LayoutGroupItemCollection)this).Add(i);
+        }
     }
 }
 

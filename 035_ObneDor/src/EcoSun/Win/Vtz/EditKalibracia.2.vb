@@ -272,7 +272,7 @@ Partial Public Class EditKalibracia
     ''' two warning texts is shown.
     ''' </summary>
     Private Sub PopisSchopny()
-        If Not Me.EditMod = EditModConstants.OnlyRead Then
+        If Not Me.EditMod = EditModConstants.[ReadOnly] Then
             If DirectCast(EditObject, tVtzZariadenieKalibracia).PrevadzkySchopne = True Then
                 GroupPodrobnosti.Text = "Podrobnosti"
                 GroupPodrobnosti.AppearanceGroup.ForeColor = Color.Black

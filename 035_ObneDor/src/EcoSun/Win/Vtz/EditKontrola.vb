@@ -102,9 +102,9 @@ Public Class EditKontrola
             End If
         End If
 
-        DirectCast(EditObject, tKontrola).PoradieRiadku = IndexNovegoRiadku
+        DirectCast(EditObject, tKontrola).iPoradieRiadku = IndexNovegoRiadku
         ' The editor is set as well as the object so the number shows on a new record.
-        BCalcEditPoradie.EditValue = Convert.ToInt32(DirectCast(EditObject, tKontrola).PoradieRiadku)
+        BCalcEditPoradie.EditValue = Convert.ToInt32(DirectCast(EditObject, tKontrola).iPoradieRiadku)
     End Sub
 
     Private Sub EditKontrola_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -52,7 +52,7 @@ Public Class uPanelGridPrehliadkyV3
             Dim lSnapPrehlad As SnapPrehladBase
             ' The constructor arguments must match the constructor of the type configured as
             ' TypSnapu, or CreateInstance throws at run time.
-            lSnapPrehlad = Activator.CreateInstance(oAplikaciaWin.SpolocneAppWin.TypSnapu, AplikaciaWin.MainForm, Nothing, reportName, Me.Name.ToString, ContainerControl.ParentForm.Name.ToString)
+            lSnapPrehlad = Activator.CreateInstance(oAplikaciaWin.SpolocneAppWin.TypSnapu, AplikaciaWin.MainForm, Nothing, reportName, Me.Name.ToString, Me.ParentForm.Name.ToString)
             lSnapPrehlad.PripravData(Me, True)
             If Not lSnapPrehlad.oSnapDataSourceDictionary.GetDefDS Is Nothing Then
                 Dim lDataSource As DevExpress.Snap.Core.API.DataSourceInfo = lSnapPrehlad.oSnapDataSourceDictionary.GetDefDS().oDataSource
@@ -281,7 +281,7 @@ Public Class uPanelGridPrehliadkyV3
                 Dim lParentControl As Control = ParentPanel
                 ' This falls back to the parent form when the panel is not hosted in a parent
                 ' panel.
-                If lParentControl Is Nothing Then lParentControl = ContainerControl.ParentForm
+                If lParentControl Is Nothing Then lParentControl = Me.ParentForm
 
                 If Not lPrehliadka.Zariadenie Is Nothing AndAlso
                     lPrehliadka.Zariadenie.DruhVtz = EnumDruhVTZ.PHP Then
@@ -317,7 +317,7 @@ Public Class uPanelGridPrehliadkyV3
             ' Only a Zamknuta report is moved to ZamknutaNano and committed at once. Any other
             ' state is left unchanged with no message.
             If lPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
-                lPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.ZamknutaNano
+                lPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Otvorená
                 lPrehliadka.SaveAndCommit()
                 Info.Vystraha("Revízna správa je sprístupnená pre editáciu !")
             End If

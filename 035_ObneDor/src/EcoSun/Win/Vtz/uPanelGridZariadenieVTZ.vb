@@ -66,7 +66,7 @@ Public Class uPanelGridZariadenieVTZ
                         sOtazka = $"Zariadenie ({oZaznam.Nazov}) má priradené prehliadky." & vbCrLf
                         sOtazka += "Chcete prehliadky zariadenia skutočne vymazať?"
                         ' The default button is No, so pressing Enter keeps the inspections.
-                        Dim vyberS As Boolean = XtraMessageBox.Show(sOtazka, "Otázka", vbYesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes
+                        Dim vyberS As Boolean = XtraMessageBox.Show(sOtazka, "Otázka", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes
                         If Not vyberS Then
                             Exit Sub
                         End If

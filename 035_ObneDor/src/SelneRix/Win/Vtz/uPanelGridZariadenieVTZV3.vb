@@ -22,7 +22,7 @@ Public Class uPanelGridZariadenieVTZV3
     End Sub
 
     Public Overrides Sub SetBarBackgroundColor()
-        BarBackgroundColor = Konstanty.BackColorZariadenie
+        BarBackgroundColor = EcoSun.Data.Konstanty.BackColorZariadenie
     End Sub
 
     Private Sub BarGenerujPrehliadky_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarGenerovatPrehliadky.ItemClick
