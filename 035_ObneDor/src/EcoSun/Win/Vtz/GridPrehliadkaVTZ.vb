@@ -47,7 +47,7 @@ Public Class GridPrehliadkaVTZ
         MainCollection = New XPServerCollectionSourceSun(lUOW, GetType(tPrehliadka), New BinaryOperator("ObjectType", lUOW.GetObjectType(lUOW.GetClassInfo(GetType(tPrehliadka)))), False)
         ' The V3 appearance opens rows in EditPrehliadkaVTZV3, and every other appearance opens
         ' them in EditPrehliadkaVTZ.
-        If CType(Me.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.TypVzhladuVTZ = TypVzhladuEcosun.V3 Then
+        If CType(Me.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.TypVzhladuVTZ = enumTypVzhladuVTZ.verzia3 Then
             UPanelGridPrehliadkyVTZ.InitAsParent(MainCollection, GetType(EditPrehliadkaVTZV3), AplikaciaWin, False, False)
         Else
             UPanelGridPrehliadkyVTZ.InitAsParent(MainCollection, GetType(EditPrehliadkaVTZ), AplikaciaWin, False, False)

@@ -968,7 +968,7 @@ Partial Class GridObjektyVTZ
 
     Friend WithEvents LayoutControlItem10 As Fw.Win.bLayoutControlItem
 
-    Friend WithEvents UPanelGridUmiestnenie As Vtz.uPanelGridObjekt
+    Friend WithEvents UPanelGridUmiestnenie As EcoSun.Win.Vtz.uPanelGridObjekt
 
     Friend WithEvents LayoutControlItem11 As Fw.Win.bLayoutControlItem
 

@@ -61,11 +61,11 @@ Public Class GridObjektyVTZ
         ' skips InitAsParent, yet the device panels below still attach to this panel.
         Select Case CType(Me.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.TypVzhladuVTZ
             Case 0
-                Me.UPanelGridUmiestnenie.InitAsParent(lCollectionSourceUmiestnenie, GetType(Vtz.EditObjekt), Me.AplikaciaWin, False, False)
+                Me.UPanelGridUmiestnenie.InitAsParent(lCollectionSourceUmiestnenie, GetType(EcoSun.Win.EditObjekt), Me.AplikaciaWin, False, False)
             Case 1
-                Me.UPanelGridUmiestnenie.InitAsParent(lCollectionSourceUmiestnenie, GetType(Vtz.EditObjekt), Me.AplikaciaWin, False, False)
+                Me.UPanelGridUmiestnenie.InitAsParent(lCollectionSourceUmiestnenie, GetType(EcoSun.Win.EditObjekt), Me.AplikaciaWin, False, False)
             Case 2
-                Me.UPanelGridUmiestnenie.InitAsParent(lCollectionSourceUmiestnenie, GetType(Vtz.EditUmiestnenieVtz), Me.AplikaciaWin, False, False)
+                Me.UPanelGridUmiestnenie.InitAsParent(lCollectionSourceUmiestnenie, GetType(EcoSun.Win.EditUmiestnenieVtz), Me.AplikaciaWin, False, False)
 
         End Select
 

@@ -25,14 +25,14 @@ Public Class uPanelGridMeranie
         'ak volajuci je prehliadka, nakopírujme všetky merania zo so zariadenia
         If Not ParentObject Is Nothing Then
             ' This is an exact type match, so a subclass of tPrehliadka copies nothing.
-            If ParentObject.GetType = GetType(Data.tPrehliadka) Then
-                Dim prehl As Data.tPrehliadka = ParentObject
+            If ParentObject.GetType = GetType(EcoSun.Data.tPrehliadka) Then
+                Dim prehl As EcoSun.Data.tPrehliadka = ParentObject
 
-                Dim ziar As Data.tZariadenie
+                Dim ziar As EcoSun.Data.tZariadenie
 
                 ziar = prehl.Zariadenie
 
-                Data.DatoveFunkcieVtz.KopirujVsetkyMeraniaNaPrehliadku(ziar, prehl)
+                EcoSun.Data.DatoveFunkcieVtz.KopirujVsetkyMeraniaNaPrehliadku(ziar, prehl)
             End If
         Else
             'ak volajcuci je gui objekt s tym nerobíme.
