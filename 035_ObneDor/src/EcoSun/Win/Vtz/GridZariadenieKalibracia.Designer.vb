@@ -101,7 +101,7 @@ Partial Class GridZariadenieKalibracia
         Me.UPanelGridZariadenieKalibracia1.filteringUIContext = Nothing
         Me.UPanelGridZariadenieKalibracia1.FormatColumnsDict = Nothing
         Me.UPanelGridZariadenieKalibracia1.GridID = Nothing
-        Me.UPanelGridZariadenieKalibracia1.GridStatusBar = ObneDor.Fw.Win.enumGridStatusBar.eBez
+        Me.UPanelGridZariadenieKalibracia1.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Skryt
         Me.UPanelGridZariadenieKalibracia1.IsLinqDatasource = False
         Me.UPanelGridZariadenieKalibracia1.jePrezeraciMod = False
         Me.UPanelGridZariadenieKalibracia1.LinqIFSource = Nothing
@@ -139,7 +139,7 @@ Partial Class GridZariadenieKalibracia
         Me.UPanelGridPorucha.filteringUIContext = Nothing
         Me.UPanelGridPorucha.FormatColumnsDict = Nothing
         Me.UPanelGridPorucha.GridID = Nothing
-        Me.UPanelGridPorucha.GridStatusBar = ObneDor.Fw.Win.enumGridStatusBar.eBez
+        Me.UPanelGridPorucha.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Skryt
         Me.UPanelGridPorucha.IsLinqDatasource = False
         Me.UPanelGridPorucha.jePrezeraciMod = False
         Me.UPanelGridPorucha.LinqIFSource = Nothing
@@ -177,7 +177,7 @@ Partial Class GridZariadenieKalibracia
         Me.UPanelGridDefiniciaPrehliadok.filteringUIContext = Nothing
         Me.UPanelGridDefiniciaPrehliadok.FormatColumnsDict = Nothing
         Me.UPanelGridDefiniciaPrehliadok.GridID = Nothing
-        Me.UPanelGridDefiniciaPrehliadok.GridStatusBar = ObneDor.Fw.Win.enumGridStatusBar.eBez
+        Me.UPanelGridDefiniciaPrehliadok.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Skryt
         Me.UPanelGridDefiniciaPrehliadok.IsLinqDatasource = False
         Me.UPanelGridDefiniciaPrehliadok.jePrezeraciMod = False
         Me.UPanelGridDefiniciaPrehliadok.LinqIFSource = Nothing
@@ -215,7 +215,7 @@ Partial Class GridZariadenieKalibracia
         Me.UPanelGridZoznamDokumetnacie1.filteringUIContext = Nothing
         Me.UPanelGridZoznamDokumetnacie1.FormatColumnsDict = Nothing
         Me.UPanelGridZoznamDokumetnacie1.GridID = Nothing
-        Me.UPanelGridZoznamDokumetnacie1.GridStatusBar = ObneDor.Fw.Win.enumGridStatusBar.eBez
+        Me.UPanelGridZoznamDokumetnacie1.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Skryt
         Me.UPanelGridZoznamDokumetnacie1.IsLinqDatasource = False
         Me.UPanelGridZoznamDokumetnacie1.jePrezeraciMod = False
         Me.UPanelGridZoznamDokumetnacie1.LinqIFSource = Nothing
@@ -253,7 +253,7 @@ Partial Class GridZariadenieKalibracia
         Me.UPanelGridPolozkyZariadenia.filteringUIContext = Nothing
         Me.UPanelGridPolozkyZariadenia.FormatColumnsDict = Nothing
         Me.UPanelGridPolozkyZariadenia.GridID = Nothing
-        Me.UPanelGridPolozkyZariadenia.GridStatusBar = ObneDor.Fw.Win.enumGridStatusBar.eBez
+        Me.UPanelGridPolozkyZariadenia.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Skryt
         Me.UPanelGridPolozkyZariadenia.IsLinqDatasource = False
         Me.UPanelGridPolozkyZariadenia.jePrezeraciMod = False
         Me.UPanelGridPolozkyZariadenia.LinqIFSource = Nothing
@@ -291,7 +291,7 @@ Partial Class GridZariadenieKalibracia
         Me.UPanelGridFilePrilohy.filteringUIContext = Nothing
         Me.UPanelGridFilePrilohy.FormatColumnsDict = Nothing
         Me.UPanelGridFilePrilohy.GridID = Nothing
-        Me.UPanelGridFilePrilohy.GridStatusBar = ObneDor.Fw.Win.enumGridStatusBar.eBez
+        Me.UPanelGridFilePrilohy.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Skryt
         Me.UPanelGridFilePrilohy.IsLinqDatasource = False
         Me.UPanelGridFilePrilohy.jePrezeraciMod = False
         Me.UPanelGridFilePrilohy.LinqIFSource = Nothing
@@ -344,7 +344,7 @@ Partial Class GridZariadenieKalibracia
         Me.UPanelGridPrehliadky.filteringUIContext = Nothing
         Me.UPanelGridPrehliadky.FormatColumnsDict = Nothing
         Me.UPanelGridPrehliadky.GridID = Nothing
-        Me.UPanelGridPrehliadky.GridStatusBar = ObneDor.Fw.Win.enumGridStatusBar.eBez
+        Me.UPanelGridPrehliadky.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Skryt
         Me.UPanelGridPrehliadky.IsLinqDatasource = False
         Me.UPanelGridPrehliadky.jePrezeraciMod = False
         Me.UPanelGridPrehliadky.LinqIFSource = Nothing
