@@ -34,4 +34,23 @@ Public Class NetBizRASTesty
         Assert.Equal("Džúsy", dzusy("Name").ToString())
         Assert.Equal(kategorie.Single(Function(k) k("CategoryCode").ToString() = "NAP")("CategoryId").ToString(), dzusy("ParentId").ToString())
     End Sub
+
+    <Fact>
+    Public Sub ProduktyObchoduSaVypisuVKazdejVerzii()
+        Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
+            Dim dph As New tDphSadzba(uow) With {.Percento = 20}
+            Dim vObchode As New tKatalog(uow) With {.Cislo = "JD1", .Nazov = "Jablkový džús", .DphSadzba = dph, .WebObchod = True, .WebObchody = S.Obchod.ToString()}
+            Dim mimo As New tKatalog(uow) With {.Cislo = "PD1", .Nazov = "Pomarančový džús"}
+            uow.CommitChanges()
+        End Using
+        For Each cesta In {"products", "v2/products", "test/products"}
+            Dim odpoved = S.Ziskaj(cesta)
+            Assert.True(HttpStatusCode.OK = odpoved.Stav, cesta & ": " & odpoved.Telo)
+            Dim produkty = JArray.Parse(odpoved.Telo)
+            Dim dzus = produkty.Single(Function(p) p("ProductCode").ToString() = "JD1")
+            Assert.Equal("Jablkový džús", dzus("Name").ToString())
+            Assert.Equal(20D, dzus("VAT").Value(Of Decimal)())
+            Assert.DoesNotContain(produkty, Function(p) p("ProductCode").ToString() = "PD1")
+        Next
+    End Sub
 End Class

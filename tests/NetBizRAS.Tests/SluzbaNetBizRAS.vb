@@ -17,11 +17,17 @@ Public Class SluzbaNetBizRAS
     Public ReadOnly Prostredie As EcoSunProstredie
     Public ReadOnly Adresar As String = Path.Combine(Path.GetTempPath(), "netbizras-" & Guid.NewGuid().ToString("N"))
     Public ReadOnly Url As String
+    Public ReadOnly Obchod As Guid
     Public ReadOnly Klient As New HttpClient With {.Timeout = TimeSpan.FromMinutes(5)}
     Private ReadOnly Host As Process
 
     Public Sub New()
         Prostredie = New EcoSunProstredie(eXPOProviders.MySQL, Server)
+        Using uow As New UnitOfWorkEcoSun(Prostredie.App)
+            Dim web As New tWebObchod(uow) With {.Kod = KodObchodu, .KartyExpCena = eAkaCenaTyp.Cena_1}
+            uow.CommitChanges()
+            Obchod = web.Oid
+        End Using
         Dim koren = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "..", "..", "..", ".."))
         Dim aplikacia = Path.Combine(koren, "045_NetBizRAS", "src")
         Directory.CreateDirectory(Path.Combine(Adresar, "App_Data"))

@@ -2,7 +2,8 @@
 // qDennik.Where(...) to IQueryable(Of tDennik) and composes further operators on it). The query is evaluated over the
 // session's loaded objects (read once, on the first operator or enumeration through IQueryable). As in XPO, whose
 // queries run as SQL with outer joins, a path through an empty reference (x.Mena.KodMeny with no Mena) gives the
-// member's default instead of failing.
+// member's default instead of failing, and so does a method called on an empty value (a NULL text column
+// never matches x.Texty.Contains(...)).
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -44,6 +45,13 @@ namespace DevExpress.Xpo
                 if (objekt == null || objekt.Type.IsValueType || objekt is ConstantExpression) return node.Update(objekt);
                 return Expression.Condition(Expression.Equal(objekt, Expression.Constant(null, objekt.Type)),
                     Expression.Default(node.Type), Expression.MakeMemberAccess(objekt, node.Member));
+            }
+            protected override Expression VisitMethodCall(MethodCallExpression node)
+            {
+                var objekt = Visit(node.Object);
+                var volanie = node.Update(objekt, Visit(node.Arguments));
+                if (objekt == null || objekt.Type.IsValueType || objekt is ConstantExpression || node.Type == typeof(void)) return volanie;
+                return Expression.Condition(Expression.Equal(objekt, Expression.Constant(null, objekt.Type)), Expression.Default(node.Type), volanie);
             }
         }
     }
