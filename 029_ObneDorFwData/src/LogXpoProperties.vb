@@ -13,7 +13,7 @@ Public Class LogXpoProperties : Implements IDisposable
         ChangedProperties.Clear()
     End Sub
     Protected Friend Sub PridajZmenu(ByVal propertyName As String, ByVal oldValue As Object, ByVal newValue As Object)
-        Dim member As XPMemberInfo = MeXPObject.ClassInfo.GetMember(propertyName)
+        Dim member As XPMemberInfo = MeXPObject.ClassInfo.FindMember(propertyName)
         If member IsNot Nothing Then
             ' The optimistic lock field changes on every save, so it would show up in every change
             ' list.

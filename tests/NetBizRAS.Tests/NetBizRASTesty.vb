@@ -53,4 +53,46 @@ Public Class NetBizRASTesty
             Assert.DoesNotContain(produkty, Function(p) p("ProductCode").ToString() = "PD1")
         Next
     End Sub
+
+    <Fact>
+    Public Sub ZakaznikSaUloziAPrecita()
+        Dim id = Guid.NewGuid()
+        Dim ulozenie = S.Posli("customer", New JObject From {{"CustomerId", id}, {"CustomerType", 0}, {"TitlePrefix", "Ing."}, {"FirstName", "Ján"},
+            {"LastName", "Novák"}, {"EmailAddress", "jan@novak.sk"}, {"RegistrationNumber", "12345678"}}.ToString())
+        Assert.True(HttpStatusCode.OK = ulozenie.Stav, ulozenie.Telo)
+        Assert.Equal("true", ulozenie.Telo)
+        Dim zakaznik = JObject.Parse(S.Ziskaj("customers/" & id.ToString()).Telo)
+        Assert.Equal("Ing. Ján Novák ", zakaznik("CustomerName").ToString())
+        Assert.Equal("Ján", zakaznik("FirstName").ToString())
+        Assert.Equal("jan@novak.sk", zakaznik("EmailAddress").ToString())
+        Assert.Equal("12345678", zakaznik("RegistrationNumber").ToString())
+        Assert.True(zakaznik("Eshop").Value(Of Boolean)())
+        Assert.Contains(JArray.Parse(S.Ziskaj("customers").Telo), Function(z) z("CustomerId").ToString() = id.ToString())
+    End Sub
+
+    <Fact>
+    Public Sub ObjednavkaSaUloziRaz_ZobraziAZmeniStav()
+        Dim id = Guid.NewGuid()
+        Dim objednavka = New JObject From {{"OrderId", id}, {"OrderNumber", "2026001"}, {"PaymentMethod", 10},
+            {"Customer", New JObject From {{"CustomerId", Guid.NewGuid()}, {"CustomerType", 1}, {"CustomerName", "Sady Záhorie s.r.o."}}},
+            {"Items", New JArray From {New JObject From {{"ProductCode", "JD9"}, {"ProductName", "Džús"}, {"UnitCount", 2}, {"UnitPrice", 1.5}, {"UnitPriceVAT", 1.8}}}}}.ToString()
+        Dim prva = S.Posli("order", objednavka)
+        Assert.True(HttpStatusCode.OK = prva.Stav, prva.Telo)
+        Assert.Equal("OK", CType(JObject.Parse(prva.Telo)("OrderWriteResult").Value(Of Integer)(), NetBizRAS.eOrderWriteResult).ToString())
+        Assert.Equal(CInt(NetBizRAS.eOrderWriteResult.OrderExists), JObject.Parse(S.Posli("order", objednavka).Telo)("OrderWriteResult").Value(Of Integer)())
+        Dim stav = JObject.Parse(S.Ziskaj("orders/" & id.ToString()).Telo)
+        Assert.Equal("2026001", stav("OrderNumber").ToString())
+        Assert.Equal(CInt(NetBizRAS.OrderStatus.Created), stav("Status").Value(Of Integer)())
+        Assert.Equal("true", S.Posli($"orders/{id}/changestate/{CInt(NetBizRAS.OrderStatus.Dispatched)}", "").Telo)
+        Assert.Equal(CInt(NetBizRAS.OrderStatus.Dispatched), JArray.Parse(S.Ziskaj("orders").Telo).Single(Function(o) o("OrderId").ToString() = id.ToString())("Status").Value(Of Integer)())
+        Assert.Equal("false", S.Posli($"orders/{Guid.NewGuid()}/changestate/1", "").Telo)
+    End Sub
+
+    <Fact>
+    Public Sub EcoSunRAS_TestOtvoriDatoveProstredie()
+        Dim odpoved = S.Ziskaj("test", S.UrlEcoSunRAS)
+        Assert.True(HttpStatusCode.OK = odpoved.Stav, odpoved.Telo)
+        Assert.Equal("EcoSunRAS: " & SluzbaNetBizRAS.DataId & " OK", JToken.Parse(odpoved.Telo).ToString())
+        Assert.Equal(HttpStatusCode.InternalServerError, S.Ziskaj("test", S.UrlEcoSunRAS.Replace(SluzbaNetBizRAS.DataId, "neznamy")).Stav)
+    End Sub
 End Class

@@ -4,9 +4,9 @@ Imports System.Net.Http
 Imports System.Net.Sockets
 
 ''' <summary>
-''' The web shop service 045 as its host serves it: the application folder (Global.asax, web.config, bin/ of 045's
-''' build, App_Data/&lt;DataId&gt;.xml) under stubs/AspNetHost on 127.0.0.1, over an EcoSun database on MariaDB that
-''' 041 made, with the records the test enters through 041's classes.
+''' The web services 045 (web shop) and 044 as their host serves them: each application folder (Global.asax, web.config,
+''' bin/ of its build, App_Data/&lt;DataId&gt;.xml) under stubs/AspNetHost on 127.0.0.1, over one EcoSun database on
+''' MariaDB that 041 made, with the records the test enters through 041's classes.
 ''' </summary>
 Public Class SluzbaNetBizRAS
     Implements IDisposable
@@ -19,42 +19,53 @@ Public Class SluzbaNetBizRAS
     Public ReadOnly Url As String
     Public ReadOnly Obchod As Guid
     Public ReadOnly Klient As New HttpClient With {.Timeout = TimeSpan.FromMinutes(5)}
-    Private ReadOnly Host As Process
+    Public ReadOnly UrlEcoSunRAS As String
+    Private ReadOnly Hosty As New List(Of Process)
 
     Public Sub New()
         Prostredie = New EcoSunProstredie(eXPOProviders.MySQL, Server)
         Using uow As New UnitOfWorkEcoSun(Prostredie.App)
-            Dim web As New tWebObchod(uow) With {.Kod = KodObchodu, .KartyExpCena = eAkaCenaTyp.Cena_1}
+            Dim typ As New tDokladTyp(uow) With {.Kod = "OBJW", .TypPohybu = New tTypPohybu(uow) With {.Kod = eTpoh.OD_PFV, .Nazov = "Objednávka"}}
+            Dim web As New tWebObchod(uow) With {.Kod = KodObchodu, .KartyExpCena = eAkaCenaTyp.Cena_1, .ObjImpTypDokladu = typ.Kod}
+            Dim firma As New tOrganizacia(uow) With {.Nazov = "Predajňa s.r.o.", .ICO = "35757442", .ICDPH = "SK2020202020"}
             uow.CommitChanges()
             Obchod = web.Oid
+            Prostredie.App.Nastavenia.Global.VlastnaOrganizacia = Prostredie.App.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
+            Prostredie.App.Nastavenia.Global.SaveAndCommit()
         End Using
         Dim koren = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "..", "..", "..", ".."))
-        Dim aplikacia = Path.Combine(koren, "045_NetBizRAS", "src")
-        Directory.CreateDirectory(Path.Combine(Adresar, "App_Data"))
-        File.Copy(Path.Combine(aplikacia, "Global.asax"), Path.Combine(Adresar, "Global.asax"))
-        File.Copy(Path.Combine(aplikacia, "web.config"), Path.Combine(Adresar, "web.config"))
-        Kopiruj(Path.Combine(aplikacia, "bin"), Path.Combine(Adresar, "bin"))
-        Dim cs As New NetBizRAS.DataConfiguration With {.Subor = Path.Combine(Adresar, "App_Data", DataId & ".xml"), .Provider = "mysql", .Server = "127.0.0.1",
-            .Port = Server.Port, .Uzivatel = "root", .Heslo = "", .Databaza = "firma", .Rok = Now.Year.ToString(), .KodWebObchod = KodObchodu}
+        Url = Spusti(Path.Combine(koren, "045_NetBizRAS", "src"), Adresar, New NetBizRAS.DataConfiguration With {.Rok = Now.Year.ToString(), .KodWebObchod = KodObchodu})
+        UrlEcoSunRAS = Spusti(Path.Combine(koren, "044_EcoSunRAS", "src"), Adresar & "-ecosunras", New EcoSunRAS.DataConfiguration With {.Rok = Now.Year.ToString(), .KodWebObchod = KodObchodu})
+    End Sub
+
+    ''' <summary> Serves a copy of one application folder in <paramref name="adresar"/> over the test's database; gives its API address. </summary>
+    Private Function Spusti(aplikacia As String, adresar As String, cs As NastaveniaCS) As String
+        Directory.CreateDirectory(Path.Combine(adresar, "App_Data"))
+        File.Copy(Path.Combine(aplikacia, "Global.asax"), Path.Combine(adresar, "Global.asax"))
+        File.Copy(Path.Combine(aplikacia, "web.config"), Path.Combine(adresar, "web.config"))
+        Kopiruj(Path.Combine(aplikacia, "bin"), Path.Combine(adresar, "bin"))
+        cs.Subor = Path.Combine(adresar, "App_Data", DataId & ".xml")
+        cs.Provider = "mysql" : cs.Server = "127.0.0.1" : cs.Port = Server.Port : cs.Uzivatel = "root" : cs.Heslo = "" : cs.Databaza = "firma"
         cs.Uloz()
         Dim port = VolnyPort()
-        Host = Process.Start(New ProcessStartInfo("mono", $"-O=-intrins ""{Path.Combine(AppContext.BaseDirectory, "AspNetHost.exe")}"" ""{Adresar}"" {port}") With {
+        Dim host = Process.Start(New ProcessStartInfo("mono", $"-O=-intrins ""{Path.Combine(AppContext.BaseDirectory, "AspNetHost.exe")}"" ""{adresar}"" {port}") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
-        Dim log = File.AppendText(Path.Combine(Adresar, "host.log"))
+        Hosty.Add(host)
+        Dim log = File.AppendText(Path.Combine(adresar, "host.log"))
         log.AutoFlush = True
-        AddHandler Host.ErrorDataReceived, Sub(o, e) log.WriteLine(e.Data)
-        Host.BeginErrorReadLine()
-        Dim riadok = Host.StandardOutput.ReadLine()
+        AddHandler host.ErrorDataReceived, Sub(o, e) log.WriteLine(e.Data)
+        host.BeginErrorReadLine()
+        Dim riadok = host.StandardOutput.ReadLine()
         If riadok Is Nothing OrElse Not riadok.StartsWith("listening") Then Throw New Exception("The host did not start: " & riadok)
         Threading.Tasks.Task.Run(Sub()
-                                     Dim l As String = Host.StandardOutput.ReadLine()
+                                     Dim l As String = host.StandardOutput.ReadLine()
                                      While l IsNot Nothing
                                          log.WriteLine(l)
-                                         l = Host.StandardOutput.ReadLine()
+                                         l = host.StandardOutput.ReadLine()
                                      End While
                                  End Sub)
-        Url = $"http://127.0.0.1:{port}/api/{DataId}/"
-    End Sub
+        Return $"http://127.0.0.1:{port}/api/{DataId}/"
+    End Function
 
     Private Shared Sub Kopiruj(zdroj As String, ciel As String)
         Directory.CreateDirectory(ciel)
@@ -71,16 +82,23 @@ Public Class SluzbaNetBizRAS
         Return port
     End Function
 
-    Public Function Ziskaj(cesta As String) As (Stav As HttpStatusCode, Telo As String)
-        Dim odpoved = Klient.GetAsync(Url & cesta).Result
+    Public Function Ziskaj(cesta As String, Optional url As String = Nothing) As (Stav As HttpStatusCode, Telo As String)
+        Dim odpoved = Klient.GetAsync(If(url, Me.Url) & cesta).Result
+        Return (odpoved.StatusCode, odpoved.Content.ReadAsStringAsync().Result)
+    End Function
+
+    Public Function Posli(cesta As String, json As String) As (Stav As HttpStatusCode, Telo As String)
+        Dim odpoved = Klient.PutAsync(Url & cesta, New StringContent(json, Text.Encoding.UTF8, "application/json")).Result
         Return (odpoved.StatusCode, odpoved.Content.ReadAsStringAsync().Result)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            Host.Kill()
-        Catch
-        End Try
+        For Each host In Hosty
+            Try
+                host.Kill()
+            Catch
+            End Try
+        Next
         Prostredie.Dispose()
         Server.Dispose()
     End Sub
