@@ -128,7 +128,7 @@ Partial Public Class EditMelvavelOsoba
 
         Dim lRodneCislo As String = BTextEditRodneCislo.EditValue.ToString.Trim
 
-        Dim lDatumNarodenia As Date = Fw.Base.PomocneFunkcie.DatumNarodeniaZRodnehoCisla(lRodneCislo)
+        Dim lDatumNarodenia As Date = Fw.Data.PomocneFunkcie.DatumNarodeniaZRodnehoCisla(lRodneCislo)
 
         ' A default Date is taken as no birth date found and ignored.
         If lDatumNarodenia <> Nothing Then
@@ -153,9 +153,9 @@ Partial Public Class EditMelvavelOsoba
         Me.UPanelGridDeti.InitAsChildEdit(EditObject, "Deti", GetType(EditVyberDieta), AplikaciaWin, True, , True)
         ' Each lookup lists only this person's numbers of one type: e-mail, home phone or mobile.
         ' The Oid is read once here, so the filter keeps that value.
-        Me.BLookUpEditXnoMail.Properties.DataSource = New Fw.Data.XPCollectionSun(Me.EditUnitOfWork, GetType(Data.tKomunikacneCislo), CriteriaOperator.Parse("[TypCisla.TypID]=? AND Osoba=?", Data.eTypCisla.Email, DirectCast(Me.EditObject, Data.Melvavel.tMelvavelOsoba).Oid))
-        Me.BLookUpEditXnoTelefon.Properties.DataSource = New Fw.Data.XPCollectionSun(Me.EditUnitOfWork, GetType(Data.tKomunikacneCislo), CriteriaOperator.Parse("[TypCisla.TypID]=? AND Osoba=?", Data.eTypCisla.CisloDomove, DirectCast(Me.EditObject, Data.Melvavel.tMelvavelOsoba).Oid))
-        Me.BLookUpEditXnoMobil.Properties.DataSource = New Fw.Data.XPCollectionSun(Me.EditUnitOfWork, GetType(Data.tKomunikacneCislo), CriteriaOperator.Parse("[TypCisla.TypID]=? AND Osoba=?", Data.eTypCisla.CisloMobil, DirectCast(Me.EditObject, Data.Melvavel.tMelvavelOsoba).Oid))
+        Me.BLookUpEditXnoMail.Properties.DataSource = New Fw.Data.XPCollectionSun(Me.EditUnitOfWork, GetType(Data.tKomunikacneCislo), CriteriaOperator.Parse("[TypCisla.TypID]=? AND Osoba=?", Data.eTypCisla.Mail, DirectCast(Me.EditObject, Data.Melvavel.tMelvavelOsoba).Oid))
+        Me.BLookUpEditXnoTelefon.Properties.DataSource = New Fw.Data.XPCollectionSun(Me.EditUnitOfWork, GetType(Data.tKomunikacneCislo), CriteriaOperator.Parse("[TypCisla.TypID]=? AND Osoba=?", Data.eTypCisla.Telefón, DirectCast(Me.EditObject, Data.Melvavel.tMelvavelOsoba).Oid))
+        Me.BLookUpEditXnoMobil.Properties.DataSource = New Fw.Data.XPCollectionSun(Me.EditUnitOfWork, GetType(Data.tKomunikacneCislo), CriteriaOperator.Parse("[TypCisla.TypID]=? AND Osoba=?", Data.eTypCisla.Mobil, DirectCast(Me.EditObject, Data.Melvavel.tMelvavelOsoba).Oid))
     End Sub
 
 

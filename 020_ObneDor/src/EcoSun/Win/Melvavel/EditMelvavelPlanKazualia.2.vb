@@ -167,13 +167,13 @@ Partial Public Class EditMelvavelPlanKazualia
         Me.controller = New DevExpress.XtraScheduler.UI.AppointmentFormController(control, apt)
     End Sub
     Private Sub ActivateSchedulerControl()
-        Kalendar = eKalendar.Novy
+        Kalendar = eKalendar.Kalendar
         CreateSchedulerControl()
         InitKalendarStorages()
     End Sub
 
     Private Sub InitKalendar()
-        If Kalendar <> eKalendar.Ziadny Then
+        If Kalendar <> eKalendar.Nič Then
             ' Status and label are restored from the stored StavSchodzky and Label whenever
             ' Kalendar is not Ziadny.
             edStatus.AppointmentStatus = Appointments.Statuses.GetById(EditPlanKazualia.StavSchodzky)
@@ -231,7 +231,7 @@ Partial Public Class EditMelvavelPlanKazualia
 
         ' This runs after binding, so a new entry shows Ziadny as its rite type.
         If EditMod = EditMod.NewItem Then
-            EditPlanKazualia.TypKazualie = EnumTypPlanKazualie.Ziadny
+            EditPlanKazualia.TypKazualie = EnumTypPlanKazualie.Iné
         End If
     End Sub
 

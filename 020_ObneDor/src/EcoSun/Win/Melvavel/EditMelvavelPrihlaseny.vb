@@ -35,7 +35,7 @@ Partial Public Class EditMelvavelPrihlaseny
         End If
 
         Me.BindXpoRtfPanel(Me.RtFpanelPoznamka, tMelvavelPrihlaseny.Fields.Poznamka.PropertyName)
-        Me.BindXpoTextEdit(Me.BTextEditIDCislo, EcoSun.Data.Melvavel.tMelvavelAktivita.Fields.EvidencneCislo.PropertyName)
+        Me.BindXpoTextEdit(Me.BTextEditIDCislo, tMelvavelPrihlaseny.Fields.EvidencneCislo.PropertyName)
         ' Assigned once rather than bound, so this text shows the birth date as it was when the
         ' form opened. Osoba must already be a tOsoba here; Nothing or another type throws.
         Me.BTextEditDatumNarodenia.EditValue =
@@ -45,8 +45,8 @@ Partial Public Class EditMelvavelPrihlaseny
 
         Me.BindXpoTextEdit(Me.BTextEditMiestoNarodenia, "Osoba.MiestoNarodenia.NazovObce")
         Me.BindXpoTextEdit(Me.BTextEditEvidCisloOs, "Osoba.EVidCislo")
-        Me.BindXpoTextEdit(Me.BTextEditDieta, tMelvavelPrihlaseny.Fields.Osoba.Fields.CeleMeno.FullName)
-        Me.BindXpoTextEdit(Me.BTextEditCeleMelvavelMeno, tMelvavelPrihlaseny.Fields.Osoba.Fields.CeleMeno.FullName)
+        Me.BindXpoTextEdit(Me.BTextEditDieta, tMelvavelPrihlaseny.Fields.Osoba.CeleMeno.FullName)
+        Me.BindXpoTextEdit(Me.BTextEditCeleMelvavelMeno, tMelvavelPrihlaseny.Fields.Osoba.CeleMeno.FullName)
 
         luPanelInfoParametre = New uPanelInfoParametre(Me.EditUnitOfWork, Me.EditObjectMelvavelPrihlasenie.Oid)
 

@@ -270,7 +270,7 @@ Namespace EcoSun.Win.Melvavel
                                 knaz.Pohlavie = enumPohlavie.Muž
                             End If
 
-                            knaz.TypOsoby = tMelvavelOsoba.EnumKnaz.kňažnému
+                            knaz.TypOsoby = tMelvavelOsoba.EnumKnaz.Kňaz
 
                             knaz.CirkZbor = cz
 
@@ -315,7 +315,7 @@ Namespace EcoSun.Win.Melvavel
 
                             nvKonfirmovana.KnazKonfirmacie = knaz
 
-                            nvKonfirmovana.StavOsoby = EnumStavOsoby.dôvera
+                            nvKonfirmovana.StavOsoby = EnumStavOsoby.Slobodný_á
 
                             ' Only an empty register number marks the person as a non-member. When
                             ' a number is present, the value is left as the new object sets it.
@@ -412,7 +412,7 @@ Namespace EcoSun.Win.Melvavel
                             ' the second set as the mother.
                             nvOtec.Pohlavie = enumPohlavie.Muž
 
-                            nvOtec.StavOsoby = EnumStavOsoby.cirkevný_človek
+                            nvOtec.StavOsoby = EnumStavOsoby.Ženatý_Vydatá
 
                             adresaOtec.Mesto = rodic1MiestoTB
                             nvOtec.Adresy.Add(adresaOtec)
@@ -536,7 +536,7 @@ Namespace EcoSun.Win.Melvavel
 
                             nvMatka.Pohlavie = enumPohlavie.Žena
 
-                            nvMatka.StavOsoby = EnumStavOsoby.cirkevný_človek
+                            nvMatka.StavOsoby = EnumStavOsoby.Ženatý_Vydatá
 
                             adresaMatka.Mesto = rodic2MiestoTB
                             nvMatka.Adresy.Add(adresaMatka)

@@ -254,7 +254,7 @@ Partial Class ImportEcmzXls
                         Else
                             krstnyOtec.Pohlavie = enumPohlavie.Muž
                         End If
-                        krstnyOtec.TypOsoby = tMelvavelOsoba.EnumKnaz.Faraz
+                        krstnyOtec.TypOsoby = tMelvavelOsoba.EnumKnaz.Kňaz
                         ' A new priest is attached to this row's congregation and gets the priest
                         ' person type.
                         krstnyOtec.CirkZbor = zbor
@@ -289,7 +289,7 @@ Partial Class ImportEcmzXls
                         narodeny.DatumNarodenia = cell_datNar
                         narodeny.CirkZbor = zbor
                         narodeny.KnazKrstu = krstnyOtec
-                        narodeny.StavOsoby = EnumStavOsoby.Aktivny
+                        narodeny.StavOsoby = EnumStavOsoby.Slobodný_á
                         ' Membership is set to False only when the row has no evidence number.
                         ' Otherwise this code does not set it.
                         If String.IsNullOrEmpty(cell_pc) Then
@@ -374,9 +374,9 @@ Partial Class ImportEcmzXls
                                 adresaOtec.Ulica = cell_tbulica
                                 adresaOtec.PSC = cell_tbpsc
                             End If
-                            otec.StavOsoby = EnumStavOsoby.Civilizovany
+                            otec.StavOsoby = EnumStavOsoby.Ženatý_Vydatá
                         Else
-                            otec.StavOsoby = EnumStavOsoby.Externy
+                            otec.StavOsoby = EnumStavOsoby.Bez_stavu
                         End If
                         adresaOtec.Mesto = cell_rodic1miestoTB
                         otec.Adresy.Add(adresaOtec)
@@ -475,9 +475,9 @@ Partial Class ImportEcmzXls
                                 adresaMatka.Ulica = cell_tbulica
                                 adresaMatka.PSC = cell_tbpsc
                             End If
-                            matka.StavOsoby = EnumStavOsoby.Civilizovany
+                            matka.StavOsoby = EnumStavOsoby.Ženatý_Vydatá
                         Else
-                            matka.StavOsoby = EnumStavOsoby.Externy
+                            matka.StavOsoby = EnumStavOsoby.Bez_stavu
                         End If
                         adresaMatka.Mesto = cell_rodic2miestoTB
                         matka.Adresy.Add(adresaMatka)
@@ -558,7 +558,7 @@ Partial Class ImportEcmzXls
                         ' surname is present, its ending overrides this: OVÁ, KÁ, LÁ, NÁ or HÁ
                         ' gives female and any other ending gives male.
                         krrodic1.Pohlavie = enumPohlavie.Muž
-                        krrodic1.StavOsoby = EnumStavOsoby.Externy
+                        krrodic1.StavOsoby = EnumStavOsoby.Bez_stavu
                         If Not String.IsNullOrEmpty(cell_krrodic1priezvisko) Then
                             If Right(cell_krrodic1priezvisko, 3).Trim.ToUpper.Equals("OVÁ") Or Right(cell_krrodic1priezvisko, 2).Trim.ToUpper.Equals("KÁ") Or Right(cell_krrodic1priezvisko, 2).Trim.ToUpper.Equals("LÁ") Or
                         Right(cell_krrodic1priezvisko, 2).Trim.ToUpper.Equals("NÁ") Or Right(cell_krrodic1priezvisko, 2).Trim.ToUpper.Equals("HÁ") Then
@@ -642,7 +642,7 @@ Partial Class ImportEcmzXls
                         End If
 
                         krrodic2.Pohlavie = enumPohlavie.Žena
-                        krrodic2.StavOsoby = EnumStavOsoby.Externy
+                        krrodic2.StavOsoby = EnumStavOsoby.Bez_stavu
                         If Not String.IsNullOrEmpty(cell_krrodic2priezvisko) Then
                             If Right(cell_krrodic2priezvisko, 3).Trim.ToUpper.Equals("OVÁ") Or Right(cell_krrodic2priezvisko, 2).Trim.ToUpper.Equals("KÁ") Or Right(cell_krrodic2priezvisko, 2).Trim.ToUpper.Equals("LÁ") Or
                         Right(cell_krrodic2priezvisko, 2).Trim.ToUpper.Equals("NÁ") Or Right(cell_krrodic2priezvisko, 2).Trim.ToUpper.Equals("HÁ") Then

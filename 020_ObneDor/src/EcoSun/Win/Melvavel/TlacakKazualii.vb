@@ -23,7 +23,7 @@ Public Class TlacakKazualii
         MyBase.New(lParamParEcoSun, lstruTlacakTree, lAplikaciaWinEcoSun)
 
         Call InitializeComponent()
-        TypTlacenia = eTypTlaceniaTlacak.Cons
+        TypTlacenia = eTypTlaceniaTlacak.FDF
         lExportPDF = New ExportToFdfMelvavel
     End Sub
 
@@ -33,7 +33,7 @@ Public Class TlacakKazualii
     ''' </summary>
     Public Overrides Function Tlac(ByVal odkial As eGroupNastavenieTlace, ByVal cotlacim As eTypTlace) As Boolean
         ' Resolved on every call, so the current default FDF folder is used each time.
-        tempDirectory = oAplikaciaWin.AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.tmpFDF)
+        tempDirectory = oAplikaciaWin.AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.tmpFDF, EnumDefDir.Predvoleny)
         If MyBase.Tlac(odkial, cotlacim) Then
             If PripravMainKolekciu(odkial) Then
                 Select Case oTlacakTree.Index

@@ -11,19 +11,6 @@ Namespace EcoSun.Win.Melvavel
 Partial Public Class EditMelvavelOsoba
     Inherits ObneDor.Fw.Win._frmEditDetail
 
-    Friend WithEvents BDateEditDatumNarodenia As bDateEdit
-    Friend WithEvents BEnumGridLookUpEditPohlavie As bImageComboBoxEdit
-    Friend WithEvents BSearchLookUpEditXnoMatka As bSearchLookUpEditXno
-    Friend WithEvents BGridLookUpEditMiestoNarodenia As bSearchLookUpEditXno
-    Friend WithEvents BCheckEditMatkaNeznama As bCheckEdit
-
-    ''' <summary>
-    ''' Set only in Load, so EditValueChanged events raised while the form is being filled before
-    ''' Load neither write to the object nor run the duplicate check.
-    ''' </summary>
-    Private uznastartoval As Boolean
-    Private zoznamPolo As String
-    Private lMypripadyCount As Integer
     Private Sub BCheckEditMatkaNeznama_CheckedChanged(sender As Object, e As EventArgs) Handles BCheckEditMatkaNeznama.CheckedChanged
         EditObjectMelvavelOsoba.MatkaNeznama = CType(BCheckEditMatkaNeznama.EditValue, Boolean)
         If EditObjectMelvavelOsoba.MatkaNeznama Then

@@ -217,7 +217,7 @@ Public Class KalendarKazualie
             param.EditObject = kazualia
             param.EditMod = EditMod.UpdateObject
         End If
-        Dim lAppoitment As New PomocnyObjektScheduler
+        Dim lAppoitment As New EcoSun.Win.Melvavel.PomocnyObjektScheduler
         lAppoitment.apt = e.Appointment
         lAppoitment.control = UPanelKalendar1.BSchedulerControl1
         lAppoitment.openRecurrenceForm = e.OpenRecurrenceForm
@@ -229,7 +229,7 @@ Public Class KalendarKazualie
         ' scheduler does not open its own form.
         If DirectCast(AplikaciaData, AplikaciaDataSelnerix).SpolocneAppData.Cyreza = True Then
             If param.EditMod = EditMod.UpdateObject Then
-                If AppForm.EditObject.NemozemRobitSave Then
+                If AppForm.EditObject.ZakazanySave Then
                     e.Handled = True
                     AppForm = Nothing
                     Exit Sub
@@ -337,7 +337,7 @@ Public Class KalendarKazualie
 
             Kazualia = TryCast(apt.GetSourceObject(Me.bSchedulerStorageKazualia), tUloha)
 
-            If Kazualia.NemozemRobitSave Then
+            If Kazualia.ZakazanySave Then
                 Kazualia.Reload()
                 RefreshNeeded = True
             End If

@@ -45,15 +45,15 @@ Public Class VyberOsobu
         ' without a membership filter.
         Dim lrCriteria As CriteriaOperator = Nothing
         Select Case oTypKazualie
-            Case EnumTypKazualie.KrstinoveOslavy
+            Case EnumTypKazualie.Vstup
                 ' This rite lists only people who are not church members, while the other matched
                 ' rites list only members.
                 lrCriteria = CriteriaOperator.Parse("ClenCirkvi = False")
-            Case EnumTypKazualie.SvatnyObrad
+            Case EnumTypKazualie.Výstup
                 lrCriteria = CriteriaOperator.Parse("ClenCirkvi = True")
             Case EnumTypKazualie.Konfirmácia
                 lrCriteria = CriteriaOperator.Parse("ClenCirkvi = True ")
-            Case EnumTypKazualie.DiamantoveSvadba
+            Case EnumTypKazualie.Odhlásenie
                 lrCriteria = CriteriaOperator.Parse("ClenCirkvi = True ")
         End Select
 
