@@ -90,13 +90,13 @@ Public Class EcoSun
         ' Runs after the rights checks, so for legal offices the two project-type items are hidden
         ' whatever the rights.
         If SessionEcoSun.Aktualna.Pravnik Then
-            Me.ASPxNavBar1.Items.FindByName("Organizacie").Text = Konstanty.STR_Klienti
-            Me.ASPxNavBar1.Items.FindByName("Projekty").Text = Konstanty.STR_Spisy
+            Me.ASPxNavBar1.Items.FindByName("Organizacie").Text = ObneDor.EcoSun.Data.Konstanty.STR_Klienti
+            Me.ASPxNavBar1.Items.FindByName("Projekty").Text = ObneDor.EcoSun.Data.Konstanty.STR_Spisy
             Me.ASPxNavBar1.Items.FindByName("ObchProjekty").Visible = False
             Me.ASPxNavBar1.Items.FindByName("ServProjekty").Visible = False
-            Me.ASPxNavBar1.Items.FindByName("NovyProjekt").Text = Konstanty.STR_NovySpis
-            Me.ASPxNavBar1.Items.FindByName("NovaOrganizacia").Text = Konstanty.STR_NovyKlient
-            Me.ASPxNavBar1.Items.FindByName("Osoby").Text = Konstanty.STR_Kontakty
+            Me.ASPxNavBar1.Items.FindByName("NovyProjekt").Text = ObneDor.EcoSun.Data.Konstanty.STR_NovySpis
+            Me.ASPxNavBar1.Items.FindByName("NovaOrganizacia").Text = ObneDor.EcoSun.Data.Konstanty.STR_NovyKlient
+            Me.ASPxNavBar1.Items.FindByName("Osoby").Text = ObneDor.EcoSun.Data.Konstanty.STR_Kontakty
         End If
 
         Me.ASPxNavBar1.Items.FindByName("Testovanie").Visible = SessionEcoSun.Aktualna.AplikaciaData.Cyreza

@@ -5,7 +5,7 @@ Partial Public Class DetailPriloha
     ''' <summary>
     ''' The shared ucEdit takes its data table and template from this handler.
     ''' </summary>
-    Private Sub ucEditOrganizacia_PredInit(ByVal ucEditControl As EcoSun.Web.ucEdit) Handles ucEditPriloha.PredInit
+    Private Sub ucEditOrganizacia_PredInit(ByVal ucEditControl As Global.EcoSun.Web.ucEdit) Handles ucEditPriloha.PredInit
         ucEditControl.TypTabulky = GetType(ObneDor.EcoSun.Data.tPriloha)
         ucEditControl.EditTemplate = GetType(tpEditPriloha)
 

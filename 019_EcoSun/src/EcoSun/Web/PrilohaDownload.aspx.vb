@@ -5,7 +5,7 @@ Partial Public Class DetailPrilohaDownload
     ''' <summary>
     ''' Same tPriloha table as the Priloha page, but with the download template.
     ''' </summary>
-    Private Sub ucEditOrganizacia_PredInit(ByVal ucEditControl As EcoSun.Web.ucEdit) Handles ucEditPrilohaDownload.PredInit
+    Private Sub ucEditOrganizacia_PredInit(ByVal ucEditControl As Global.EcoSun.Web.ucEdit) Handles ucEditPrilohaDownload.PredInit
         ucEditControl.TypTabulky = GetType(ObneDor.EcoSun.Data.tPriloha)
         ucEditControl.EditTemplate = GetType(tpEditPrilohaDownload)
 

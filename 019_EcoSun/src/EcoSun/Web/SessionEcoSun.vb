@@ -54,7 +54,7 @@ Namespace EcoSun.Web
         If _aplikaciaData Is Nothing Then
           ' The default data layer is attached before anything reads Nastavenia or the database
           ' name.
-          _aplikaciaData = New AplikaciaDataEcosun(eAplikaciaTyp.VenueOrganizerWeb, System.Web.HttpContext.Current.Server.MapPath("~"))
+          _aplikaciaData = New AplikaciaDataEcosun(eAplikaciaTyp.VenueOrganizerWeb, System.Web.HttpContext.Current.Server.MapPath("~"), New SpolocneAppDataEcoSun)
           _aplikaciaData.NastavDefaultDataLayerSun(WebXpoHelper.DataLayer(_aplikaciaData))
           Dim loInicialized As Boolean = _aplikaciaData.Nastavenia.IsInicialized
           NazovDatabazy = WebXpoHelper.NazovDatabazy
@@ -393,7 +393,7 @@ Namespace EcoSun.Web
 
     End Sub
 
-    Public Function FontVelkost(Prvok As DevExpress.Web.ASPxClasses.ASPxWebControl) As System.Web.UI.WebControls.FontUnit
+    Public Function FontVelkost(Prvok As System.Web.UI.WebControls.WebControl) As System.Web.UI.WebControls.FontUnit
       Dim lEndFont As System.Web.UI.WebControls.FontUnit
       ' The normal size keeps the control's own font size; only small and large replace it, with 6
       ' and 12.
@@ -467,7 +467,7 @@ Namespace EcoSun.Web
               If Not itmX.ExpresionVyraz Is Nothing And Not String.IsNullOrEmpty(itmX.ExpresionVyraz) Then
                 jeCustomStlpec = True
               Else
-                If PreverStlpce(loClassInfo, itmX.Stlpec, jestring) Then
+                If GlobalData.PreverStlpce(loClassInfo, itmX.Stlpec, jestring, Nothing, Nothing) Then
                   jeCustomStlpec = True
                 End If
               End If
@@ -583,9 +583,9 @@ Namespace EcoSun.Web
       If Not String.IsNullOrEmpty(alTStlpec.GridCaptionVL) Then
         loGrdCol.Caption = alTStlpec.GridCaptionVL
       Else
-        If oAplikaciaData.SkratkaJazyka = eTypJazyka.Slovenský Then
+        If oAplikaciaData.SpolocneAppBase.SkratkaJazyka = eTypJazyka.Slovenský Then
           loGrdCol.Caption = alTStlpec.GridCaptionSK
-        ElseIf oAplikaciaData.SkratkaJazyka = eTypJazyka.Anglicky Then
+        ElseIf oAplikaciaData.SpolocneAppBase.SkratkaJazyka = eTypJazyka.Anglicky Then
           loGrdCol.Caption = alTStlpec.GridCaptionEN
         End If
       End If

@@ -5,7 +5,7 @@ Partial Public Class DetailSprava
     ''' <summary>
     ''' Sets ucEdit's table and template whenever ucEditSprava raises PredInit.
     ''' </summary>
-    Private Sub ucEditSprava_PredInit(ByVal ucEditControl As EcoSun.Web.ucEdit) Handles ucEditSprava.PredInit
+    Private Sub ucEditSprava_PredInit(ByVal ucEditControl As Global.EcoSun.Web.ucEdit) Handles ucEditSprava.PredInit
         ucEditControl.TypTabulky = GetType(ObneDor.EcoSun.Data.tSprava)
         ucEditControl.EditTemplate = GetType(tpEditSprava)
 

@@ -5,7 +5,7 @@ Partial Public Class DetailStavKontaktu
     ''' <summary>
     ''' Contact-status page: ucEdit needs both the table type and its template.
     ''' </summary>
-    Private Sub ucEditOrganizacia_PredInit(ByVal ucEditControl As EcoSun.Web.ucEdit) Handles ucEditStavKontaktu.PredInit
+    Private Sub ucEditOrganizacia_PredInit(ByVal ucEditControl As Global.EcoSun.Web.ucEdit) Handles ucEditStavKontaktu.PredInit
         ucEditControl.TypTabulky = GetType(ObneDor.EcoSun.Data.tStavKontaktu)
         ucEditControl.EditTemplate = GetType(tpEditStavKontaktu)
 

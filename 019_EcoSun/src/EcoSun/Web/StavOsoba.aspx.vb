@@ -5,7 +5,7 @@ Partial Public Class DetailStavOsoba
     ''' <summary>
     ''' Person-status page: the handler supplies ucEdit with table type and template.
     ''' </summary>
-    Private Sub ucEditOrganizacia_PredInit(ByVal ucEditControl As EcoSun.Web.ucEdit) Handles ucEditStavOsoba.PredInit
+    Private Sub ucEditOrganizacia_PredInit(ByVal ucEditControl As Global.EcoSun.Web.ucEdit) Handles ucEditStavOsoba.PredInit
         ucEditControl.TypTabulky = GetType(ObneDor.EcoSun.Data.tStavOsoby)
         ucEditControl.EditTemplate = GetType(tpEditStavOsoba)
 

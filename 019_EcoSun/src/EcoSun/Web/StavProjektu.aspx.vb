@@ -5,7 +5,7 @@ Partial Public Class DetailStavProjektu
     ''' <summary>
     ''' Project-status page: the table is tStavPripadu, edited through tpEditStavProjektu.
     ''' </summary>
-    Private Sub ucEditOrganizacia_PredInit(ByVal ucEditControl As EcoSun.Web.ucEdit) Handles ucEditStavProjektu.PredInit
+    Private Sub ucEditOrganizacia_PredInit(ByVal ucEditControl As Global.EcoSun.Web.ucEdit) Handles ucEditStavProjektu.PredInit
         ucEditControl.TypTabulky = GetType(ObneDor.EcoSun.Data.tStavPripadu)
         ucEditControl.EditTemplate = GetType(tpEditStavProjektu)
 

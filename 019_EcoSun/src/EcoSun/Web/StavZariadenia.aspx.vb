@@ -5,7 +5,7 @@ Partial Public Class DetailStavZariadenia
     ''' <summary>
     ''' Device-status page: ucEdit receives tStavZariadenia and its template on PredInit.
     ''' </summary>
-    Private Sub ucEditOrganizacia_PredInit(ByVal ucEditControl As EcoSun.Web.ucEdit) Handles ucEditStavZariadenia.PredInit
+    Private Sub ucEditOrganizacia_PredInit(ByVal ucEditControl As Global.EcoSun.Web.ucEdit) Handles ucEditStavZariadenia.PredInit
         ucEditControl.TypTabulky = GetType(ObneDor.EcoSun.Data.tStavZariadenia)
         ucEditControl.EditTemplate = GetType(tpEditStavZariadenia)
 

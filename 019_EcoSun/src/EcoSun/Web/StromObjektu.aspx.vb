@@ -594,7 +594,7 @@ Public Class StromObjectu
             Dim parentItemy As TreeListNode
             If (podpripady = False) Then
                 If itemePripady.Count > 1 Then
-                    parentItemy = createNodes(SessionEcoSun.Aktualna.DajTextPravnik("Prípady", Konstanty.STR_Spisy), "", "", -1, rootNode, Nothing, dajClasinfo(GetType(tPripad)))
+                    parentItemy = createNodes(SessionEcoSun.Aktualna.DajTextPravnik("Prípady", ObneDor.EcoSun.Data.Konstanty.STR_Spisy), "", "", -1, rootNode, Nothing, dajClasinfo(GetType(tPripad)))
                 Else
                     parentItemy = rootNode
                 End If

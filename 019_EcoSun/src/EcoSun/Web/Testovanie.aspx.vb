@@ -5,7 +5,7 @@ Partial Public Class DetailTestovanie
     ''' <summary>
     ''' Testing-records page: ucEdit gets tTestovanie and its edit template here.
     ''' </summary>
-    Private Sub ucEditOrganizacia_PredInit(ByVal ucEditControl As EcoSun.Web.ucEdit) Handles ucEditTestovanie.PredInit
+    Private Sub ucEditOrganizacia_PredInit(ByVal ucEditControl As Global.EcoSun.Web.ucEdit) Handles ucEditTestovanie.PredInit
         ucEditControl.TypTabulky = GetType(ObneDor.EcoSun.Data.tTestovanie)
         ucEditControl.EditTemplate = GetType(tpEditTestovanie)
 

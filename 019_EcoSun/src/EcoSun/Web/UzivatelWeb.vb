@@ -44,7 +44,7 @@ Namespace EcoSun.Web
       End If
       Using uow As New UnitOfWorkSun(SessionEcoSun.Aktualna.AplikaciaData)
         'zistenie typu skupiny užívateľa------------------------------------------------------------------------------------------------------------------
-        If SessionEcoSun.Aktualna.AplikaciaData.Cyreza Then
+        If SessionEcoSun.Aktualna.AplikaciaData.SpolocneAppData.Cyreza Then
           najdenyUzivatel = uow.FindObject(Of tUzivatel)(CriteriaOperator.Parse("LoginMeno = ? And Skupina.LoginMeno = ?", LoginMeno, "externý"))
           If najdenyUzivatel IsNot Nothing Then
             Me.CyrezaTypUzivatela = eCyrezaUzivatel.Externy

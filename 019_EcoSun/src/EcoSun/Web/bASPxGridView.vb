@@ -353,7 +353,7 @@ Public Class bASPxGridView
             Odpoved_Callbacku = "Súbor je zamknutý : " + vbNewLine + priadresare.Name
             Return
         End If
-        Dim ser As New Xml.Serialization.XmlSerializer(GetType(AspxGridLayout))
+        Dim ser As New System.Xml.Serialization.XmlSerializer(GetType(AspxGridLayout))
         ' FileMode.Create overwrites any earlier layout.
         Dim Stream As New FileStream(priadresare.FullName, FileMode.Create)
         Dim writer As New XmlTextWriter(Stream, Nothing)
@@ -398,7 +398,7 @@ Public Class bASPxGridView
         End If
 
 
-        Dim ser As New Xml.Serialization.XmlSerializer(GetType(AspxGridLayout))
+        Dim ser As New System.Xml.Serialization.XmlSerializer(GetType(AspxGridLayout))
         Dim Stream As New FileStream(kdeJe, FileMode.Open, FileAccess.Read)
         Dim reader As New XmlTextReader(Stream)
         ' Stops the reader from fetching external DTDs or entities named in the file.

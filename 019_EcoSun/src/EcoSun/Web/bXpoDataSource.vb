@@ -64,7 +64,7 @@ Namespace EcoSun.Web
 
         Public Property iCriteria() As CriteriaOperator Implements iXpoCollection.iCriteria
             Get
-                Return MyBase.Criteria
+                Return CriteriaOperator.Parse(MyBase.Criteria)
             End Get
             Set(ByVal Value As CriteriaOperator)
                 ' Value must not be Nothing; only its string form is stored.
@@ -101,9 +101,9 @@ Namespace EcoSun.Web
 
         Public Sub GetSecuritiCriteria() Implements iXpoCollection.GetSecuritiCriteria
             ' Keeps the criteria as it was before security is merged in.
-            iFixCriteria = MyBase.Criteria
+            iFixCriteria = CriteriaOperator.Parse(MyBase.Criteria)
             ' The merged criteria is cleaned up as text before it is assigned back.
-            Dim SecuritiCriteria As String = GlobalData.GetSecurityCriteria(Me, MyBase.Criteria).ToString.Replace("? And", "")
+            Dim SecuritiCriteria As String = GlobalData.GetSecurityCriteria(Me, CriteriaOperator.Parse(MyBase.Criteria)).ToString.Replace("? And", "")
             ' Unquotes a Kalendar condition that arrived as a string literal.
             SecuritiCriteria = SecuritiCriteria.Replace("'[Kalendar] = True'", "[Kalendar] = True")
             ' Unquotes a '[Typ] = n' literal, keeping only one character of the value. For

@@ -38,7 +38,7 @@ Namespace EcoSun.Web
             pol = GetstrucMenu()
             pol.Meno = "Osoby"
             ' The label comes from DajTextPravnik, while Meno stays "Osoby".
-            pol.Text = SessionEcoSun.Aktualna.DajTextPravnik("Osoby", Konstanty.STR_Kontakty)
+            pol.Text = SessionEcoSun.Aktualna.DajTextPravnik("Osoby", ObneDor.EcoSun.Data.Konstanty.STR_Kontakty)
             pol.ObrazokUrl = "~/Images/BO_Contact.png"
             pol.JavaScript = "OpenWindow('GridOsoby.aspx',0,'Organizacia');"
             Vrat.Add(pol)
@@ -52,7 +52,7 @@ Namespace EcoSun.Web
 
             pol = GetstrucMenu()
             pol.Meno = "Projekty"
-            pol.Text = SessionEcoSun.Aktualna.DajTextPravnik("Prípady", Konstanty.STR_Spisy)
+            pol.Text = SessionEcoSun.Aktualna.DajTextPravnik("Prípady", ObneDor.EcoSun.Data.Konstanty.STR_Spisy)
             pol.ObrazokUrl = "~/Images/ProjektOP.png"
             pol.JavaScript = "OpenWindow('GridProjekty.aspx',0,'Organizacia');"
             Vrat.Add(pol)
@@ -60,7 +60,7 @@ Namespace EcoSun.Web
             ' Goes under Projekty; hidden whenever Projekty is hidden for read rights.
             pol = GetstrucMenu()
             pol.Meno = "NovyPripad"
-            pol.Text = "Nový " + SessionEcoSun.Aktualna.DajTextPravnik("prípad", Konstanty.STR_Spis.ToLower)
+            pol.Text = "Nový " + SessionEcoSun.Aktualna.DajTextPravnik("prípad", ObneDor.EcoSun.Data.Konstanty.STR_Spis.ToLower)
             pol.ObrazokUrl = "~/Images/Novy.png"
             pol.Rodic = "Projekty"
             pol.JavaScript = "OpenWindowVezba('DetailProjekt.aspx', 0,'?','VazbaOrg');"

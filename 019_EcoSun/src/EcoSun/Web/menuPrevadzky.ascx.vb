@@ -30,7 +30,7 @@ Public Class menuPrevadzky
 
         pol = GetstrucMenu()
         pol.Meno = "Projekty"
-        pol.Text = SessionEcoSun.Aktualna.DajTextPravnik("Prípady", Konstanty.STR_Spisy)
+        pol.Text = SessionEcoSun.Aktualna.DajTextPravnik("Prípady", ObneDor.EcoSun.Data.Konstanty.STR_Spisy)
         pol.ObrazokUrl = "~/Images/ProjektOP.png"
         pol.JavaScript = "OpenWindow('GridProjekty.aspx',0,'Prevadzka');"
         Vrat.Add(pol)
@@ -38,7 +38,7 @@ Public Class menuPrevadzky
         ' Nested under Projekty, so it is hidden with it when read rights are missing.
         pol = GetstrucMenu()
         pol.Meno = "NovyPripad"
-        pol.Text = "Nový " + SessionEcoSun.Aktualna.DajTextPravnik("prípad", Konstanty.STR_Spis.ToLower)
+        pol.Text = "Nový " + SessionEcoSun.Aktualna.DajTextPravnik("prípad", ObneDor.EcoSun.Data.Konstanty.STR_Spis.ToLower)
         pol.ObrazokUrl = "~/Images/Novy.png"
         pol.Rodic = "Projekty"
         pol.JavaScript = "OpenWindowVezba('DetailProjekt.aspx', 0,'?','VazbaPrev');"

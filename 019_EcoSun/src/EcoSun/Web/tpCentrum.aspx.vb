@@ -1,6 +1,6 @@
 Namespace EcoSun.Web
 Public Class tpCentrum
-  Inherits EcoSun.Web.tpEdit
+  Inherits Global.EcoSun.Web.tpEdit
 
   Private Sub Page_Init(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Init
   End Sub

@@ -12,7 +12,7 @@ Partial Public Class tpEditAdresa
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents EditMenu1 As EcoSun.Web.ucEditMenuControl
+    Protected WithEvents EditMenu1 As Global.EcoSun.Web.ucEditMenuControl
 
     '''<summary>
     '''ASPxTextBox2 control.
@@ -21,7 +21,7 @@ Partial Public Class tpEditAdresa
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents ASPxTextBox2 As EcoSun.Web.bASPxTextBox
+    Protected WithEvents ASPxTextBox2 As Global.EcoSun.Web.bASPxTextBox
 
     '''<summary>
     '''BASPxTextBox1 control.
@@ -30,7 +30,7 @@ Partial Public Class tpEditAdresa
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents BASPxTextBox1 As EcoSun.Web.bASPxTextBox
+    Protected WithEvents BASPxTextBox1 As Global.EcoSun.Web.bASPxTextBox
 
     '''<summary>
     '''LayoutItemNestedControlContainer2 control.
@@ -75,7 +75,7 @@ Partial Public Class tpEditAdresa
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents ASPxTextBoxMesto As EcoSun.Web.bASPxTextBox
+    Protected WithEvents ASPxTextBoxMesto As Global.EcoSun.Web.bASPxTextBox
 
     '''<summary>
     '''BASPxTextBox3 control.
@@ -84,7 +84,7 @@ Partial Public Class tpEditAdresa
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents BASPxTextBox3 As EcoSun.Web.bASPxTextBox
+    Protected WithEvents BASPxTextBox3 As Global.EcoSun.Web.bASPxTextBox
 
     '''<summary>
     '''BASPxTextBox2 control.
@@ -93,7 +93,7 @@ Partial Public Class tpEditAdresa
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents BASPxTextBox2 As EcoSun.Web.bASPxTextBox
+    Protected WithEvents BASPxTextBox2 As Global.EcoSun.Web.bASPxTextBox
 
     '''<summary>
     '''bASPxGridLookup2 control.
@@ -102,7 +102,7 @@ Partial Public Class tpEditAdresa
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents bASPxGridLookup2 As EcoSun.Web.bASPxGridLookup
+    Protected WithEvents bASPxGridLookup2 As Global.EcoSun.Web.bASPxGridLookup
 
     '''<summary>
     '''BASPxTextBox4 control.
@@ -111,7 +111,7 @@ Partial Public Class tpEditAdresa
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents BASPxTextBox4 As EcoSun.Web.bASPxTextBox
+    Protected WithEvents BASPxTextBox4 As Global.EcoSun.Web.bASPxTextBox
 
     '''<summary>
     '''XpoDataSourceStat control.
@@ -120,6 +120,6 @@ Partial Public Class tpEditAdresa
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents XpoDataSourceStat As EcoSun.Web.bXpoDataSource
+    Protected WithEvents XpoDataSourceStat As Global.EcoSun.Web.bXpoDataSource
 End Class
 End Namespace

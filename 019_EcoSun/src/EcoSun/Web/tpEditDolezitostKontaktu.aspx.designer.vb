@@ -12,7 +12,7 @@ Partial Public Class tpEditDolezitostKontaktu
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents EditMenu1 As EcoSun.Web.ucEditMenuControl
+    Protected WithEvents EditMenu1 As Global.EcoSun.Web.ucEditMenuControl
 
     '''<summary>
     '''bASPxTextBox1 control.
@@ -21,6 +21,6 @@ Partial Public Class tpEditDolezitostKontaktu
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents bASPxTextBox1 As EcoSun.Web.bASPxTextBox
+    Protected WithEvents bASPxTextBox1 As Global.EcoSun.Web.bASPxTextBox
 End Class
 End Namespace

@@ -1,6 +1,6 @@
 Namespace EcoSun.Web
 Public Class tpEditDolezitostOsoby
-  Inherits EcoSun.Web.tpEdit
+  Inherits Global.EcoSun.Web.tpEdit
 
 End Class
 End Namespace

@@ -53,11 +53,11 @@ Public Class tpEditOrganizacia
 
       '' back
       formlayout1.FindItemByPath("0_0_0_0").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_0_0_0").Caption, "ID klienta")
-      formlayout1.FindItemByPath("0_0_0_1").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_0_0_1").Caption, Konstanty.STR_Klient)
-      formlayout1.FindItemByPath("0_0_0_3").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_0_0_3").Caption, Konstanty.STR_IcoRc)
+      formlayout1.FindItemByPath("0_0_0_1").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_0_0_1").Caption, ObneDor.EcoSun.Data.Konstanty.STR_Klient)
+      formlayout1.FindItemByPath("0_0_0_3").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_0_0_3").Caption, ObneDor.EcoSun.Data.Konstanty.STR_IcoRc)
 
-      formlayout1.FindItemByPath("0_0_0").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_0_0").Caption, Konstanty.STR_Klient)
-      formlayout1.FindItemByPath("0_0").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_0").Caption, Konstanty.STR_Klient)
+      formlayout1.FindItemByPath("0_0_0").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_0_0").Caption, ObneDor.EcoSun.Data.Konstanty.STR_Klient)
+      formlayout1.FindItemByPath("0_0").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_0").Caption, ObneDor.EcoSun.Data.Konstanty.STR_Klient)
       formlayout1.FindItemByPath("0_1_6").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_1_6").Caption, "Typ klienta")
 
 

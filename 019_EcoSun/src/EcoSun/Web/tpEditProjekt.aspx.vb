@@ -74,7 +74,7 @@ Public Class tpEditProjekt
 
         ' The "0_0_0" and "0_0_1" paths are layout positions, so reordering the form layout
         ' changes which captions get the lawyer text.
-        formlayout1.FindItemByPath("0_0_0").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_0_0").Caption, Konstanty.STR_Klient)
+        formlayout1.FindItemByPath("0_0_0").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_0_0").Caption, ObneDor.EcoSun.Data.Konstanty.STR_Klient)
         formlayout1.FindItemByPath("0_0_1").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_0_1").Caption, "Nadrad.spis")
 
         ' Callbacks skip this so the organisation and category picked through

@@ -116,7 +116,7 @@ Public Class ucGridCentrum
     End Sub
 
     Private Sub GridViewEcoSun1_StartMenu() Handles GridViewEcoSun1.StartMenu
-        GridViewEcoSun1.ASPxGridViewSun.menuPoloziek = New EcoSun.Web.menuUlohy(False, Request)
+        GridViewEcoSun1.ASPxGridViewSun.menuPoloziek = New Global.EcoSun.Web.menuUlohy(False, Request)
     End Sub
 
     Private Sub GridViewEcoSun1_CreateTemplate(ByVal sender As Object) Handles GridViewEcoSun1.CreateTemplate

@@ -16,7 +16,7 @@ Public Class ucGridObchodnyPripad
     End Sub
 
     Private Sub GridViewEcoSunOsoba_StartMenu() Handles GridViewEcoSun1.StartMenu
-        GridViewEcoSun1.ASPxGridViewSun.menuPoloziek = New EcoSun.Web.menuProjekty(False)
+        GridViewEcoSun1.ASPxGridViewSun.menuPoloziek = New Global.EcoSun.Web.menuProjekty(False)
     End Sub
 End Class
 End Namespace

@@ -14,7 +14,7 @@ Public Class ucGridOrganizacia
     ''' A new menu instance is created each time the panel raises StartMenu.
     ''' </summary>
     Private Sub GridViewEcoSun1_StartMenu() Handles GridViewEcoSun1.StartMenu
-        GridViewEcoSun1.ASPxGridViewSun.menuPoloziek = New EcoSun.Web.menuOrganizacie(False)
+        GridViewEcoSun1.ASPxGridViewSun.menuPoloziek = New Global.EcoSun.Web.menuOrganizacie(False)
     End Sub
 End Class
 End Namespace

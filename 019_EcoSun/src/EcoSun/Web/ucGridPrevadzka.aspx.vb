@@ -15,7 +15,7 @@ Public Class ucGridPrevadzka
     ''' call creates a fresh menu.
     ''' </summary>
     Private Sub GridViewEcoSunOsoba_StartMenu() Handles GridViewPanelPrevadzka.StartMenu
-        GridViewPanelPrevadzka.ASPxGridViewSun.menuPoloziek = New EcoSun.Web.menuPrevadzky(False)
+        GridViewPanelPrevadzka.ASPxGridViewSun.menuPoloziek = New Global.EcoSun.Web.menuPrevadzky(False)
     End Sub
 
 End Class
