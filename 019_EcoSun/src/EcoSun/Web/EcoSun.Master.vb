@@ -99,7 +99,7 @@ Public Class EcoSun
             Me.ASPxNavBar1.Items.FindByName("Osoby").Text = ObneDor.EcoSun.Data.Konstanty.STR_Kontakty
         End If
 
-        Me.ASPxNavBar1.Items.FindByName("Testovanie").Visible = SessionEcoSun.Aktualna.AplikaciaData.Cyreza
+        Me.ASPxNavBar1.Items.FindByName("Testovanie").Visible = SessionEcoSun.Aktualna.AplikaciaData.SpolocneAppData.Cyreza
         If Not SessionEcoSun.Aktualna.UzivatelWeb.JePrihlaseny Then
             Me.ASPxLabelPrihlasenyUzivatel.Text = "Používateľ: (neprihlásený)"
             ' Saves the current address so login can return here.

@@ -605,13 +605,13 @@ Public Class StromObjectu
             Dim lStateImageIndex As Integer = 5
             For Each itemPripad As tPripad In itemePripady
                 Select Case itemPripad.Typ
-                    Case eTypPripadu.Servisny
+                    Case eTypPripadu.Servis
                         typPripadu = "Servis"
                         lStateImageIndex = 7
-                    Case eTypPripadu.Obchodny
+                    Case eTypPripadu.Obchod
                         typPripadu = "Obchod"
                         lStateImageIndex = 6
-                    Case eTypPripadu.Projektovy
+                    Case eTypPripadu.Projekt
                         typPripadu = "Projekt"
                         lStateImageIndex = 5
                 End Select

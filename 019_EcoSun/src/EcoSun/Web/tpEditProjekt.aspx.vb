@@ -61,12 +61,12 @@ Public Class tpEditProjekt
             Case "O"    'Base sa vytvara odvolanie v OP
                 Me.IconEdit = "~/Images/BO_Lead.png"
                 If Not IsPostBack Then
-                    Session(lTYPindex) = CInt(eTypPripadu.Odvolanie).ToString
+                    Session(lTYPindex) = CInt(eTypPripadu.Obchod).ToString
                 End If
             Case "S"    'Base sa vytvara servis v PP
                 Me.IconEdit = "~/Images/BO_servis.png"
                 If Not IsPostBack Then
-                    Session(lTYPindex) = CInt(eTypPripadu.Servisny).ToString
+                    Session(lTYPindex) = CInt(eTypPripadu.Servis).ToString
                 End If
         End Select
 
@@ -135,9 +135,9 @@ Public Class tpEditProjekt
                 Case "P" 'Base sa vytvara projekt v PP
                     lProjekt.Typ = eTypPripadu.Projekt
                 Case "O" 'Base sa vytvara odvolanie v OP
-                    lProjekt.Typ = eTypPripadu.Odvolanie
+                    lProjekt.Typ = eTypPripadu.Obchod
                 Case "S" 'Base sa vytvara servis v PP
-                    lProjekt.Typ = eTypPripadu.Servisny
+                    lProjekt.Typ = eTypPripadu.Servis
             End Select
         End If
 

@@ -11,7 +11,7 @@ Public Class ucGridObchodnyPripad
         ' The detail page passed here is EditProjekt.aspx, not the EditPage set above.
         GridViewEcoSun1.NastavDataSource(GetType(tPripad), "Organizacia", "EditProjekt.aspx")
         ' Only cases of type ObchodnyPripad are listed; the criteria is kept as a string.
-        GridViewEcoSun1.XpoDataSourceSun.Criteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("Typ=?", eTypPripadu.ObchodnyPripad).ToString
+        GridViewEcoSun1.XpoDataSourceSun.Criteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("Typ=?", eTypPripadu.Obchod).ToString
         GridViewEcoSun1.DataBind()
     End Sub
 

@@ -17,7 +17,7 @@ Partial Public Class ucGridServisnyPripad
 
         ' Set after the panel setup, so it overwrites any criteria set there. The rebind below
         ' makes the grid show only service cases.
-        Me.GridViewEcoSun1.XpoDataSourceSun.Criteria = CriteriaOperator.Parse("Typ=?", eTypPripadu.ServisnyPripad).ToString()
+        Me.GridViewEcoSun1.XpoDataSourceSun.Criteria = CriteriaOperator.Parse("Typ=?", eTypPripadu.Servis).ToString()
         Me.GridViewEcoSun1.DataBind()
 
     End Sub
