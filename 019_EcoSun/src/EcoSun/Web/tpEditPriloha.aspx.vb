@@ -16,7 +16,7 @@ Public Class tpEditPriloha
         Dim b As tPriloha = DirectCast(EditControl.EditObject, tPriloha)
         bASPxLabelPovodnaCesta.Text = b.PovodnaCesta
         bASPxLabelVelkost.Text = String.Format("{0} ({1} B)", b.VelkostFormat, b.Velkost)
-        bASPxLabelTyp.Text = b.Typ
+        bASPxLabelTyp.Text = b.Pripona
     End Sub
 
     Public Overrides Sub InitData()

@@ -55,7 +55,7 @@ Partial Public Class tpEditTestovanie
         XpoDataSourceOsoba.Session = EditControl.uow
 
         Select Case SessionEcoSun.Aktualna.UzivatelWeb.CyrezaTypUzivatela
-            Case UzivatelWeb.eCyrezaUzivatel.Externy, UzivatelWeb.eCyrezaUzivatel.VoskreVzdialeny, UzivatelWeb.eCyrezaUzivatel.Skuska
+            Case UzivatelWeb.eCyrezaUzivatel.Externy
                 Me.SetCriteriaXpoDatasource(XpoDataSourcePripad, "", DevExpress.Data.Filtering.CriteriaOperator.Parse("[Zodpovedny] = ?", SessionEcoSun.Aktualna.UzivatelWeb.Uzivatel.Oid).ToString)
         End Select
 

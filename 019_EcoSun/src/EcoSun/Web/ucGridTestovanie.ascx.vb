@@ -15,7 +15,7 @@ Partial Public Class ucGridTestovanie
     Public Sub NastavDataSource()
 
         ' External users get the logout page in the client-side property cpStrankaPoKoniec.
-        If SessionEcoSun.Aktualna.UzivatelWeb.CyrezaTypUzivatela = ObneDor.EcoSun.Data.UzivatelWeb.eCyrezaUzivatel.Externy Then
+        If SessionEcoSun.Aktualna.UzivatelWeb.CyrezaTypUzivatela = UzivatelWeb.eCyrezaUzivatel.Externy Then
             Me.GridViewEcoSunTestovanie.ASPxGridViewSun.JSProperties.Item("cpStrankaPoKoniec") = "../Forms/Logout.aspx"
         End If
 
@@ -30,9 +30,9 @@ Partial Public Class ucGridTestovanie
 
             Select Case SessionEcoSun.Aktualna.UzivatelWeb.CyrezaTypUzivatela
 
-                Case ObneDor.EcoSun.Data.UzivatelWeb.eCyrezaUzivatel.Externy, _
-                     ObneDor.EcoSun.Data.UzivatelWeb.eCyrezaUzivatel.Vedúci, _
-                     ObneDor.EcoSun.Data.UzivatelWeb.eCyrezaUzivatel.Štandardný
+                Case UzivatelWeb.eCyrezaUzivatel.Externy, _
+                     UzivatelWeb.eCyrezaUzivatel.Management, _
+                     UzivatelWeb.eCyrezaUzivatel.Plebs
 
                     ' Limits the list to tasks where the user is Zabezpecuje2 or Zadavatel2. This
                     ' replaces any criteria set by the panel setup.
