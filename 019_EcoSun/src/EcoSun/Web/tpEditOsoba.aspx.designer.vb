@@ -11,6 +11,7 @@ Partial Public Class tpEditOsoba
     '''<remarks>
     '''Auto-generated property.
     '''</remarks>
+#If False Then ' The explicit form of a WithEvents override (as the compiler makes it for Handles), which the compiler refuses in source; its handler PoVytvoreniEdit stands nowhere.
     Public Overrides Property EditControl() As ucEdit
 
         Get
@@ -31,6 +32,7 @@ Partial Public Class tpEditOsoba
             End If
         End Set
     End Property
+#End If
 
     '''<summary>
     '''EditMenu1 control.

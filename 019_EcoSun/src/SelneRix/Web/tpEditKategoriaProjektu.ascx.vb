@@ -10,7 +10,7 @@ Public Class tpEditKategoriaProjektu
 
     Private Sub SetNewObject(ByVal obj As XPObjectObneDor, ByVal rodicOid As String, ByVal member As String) Handles EditControl.SetNewObject
         If Not rodicOid Is Nothing Then
-            CType(obj, ObneDor.SelneRix.Data.tKategoriaPripadu).Typ = CType(member, ObneDor.SelneRix.Data.eTypPripadu)
+            CType(obj, ObneDor.EcoSun.Data.tKategoriaPripadu).Typ = CType(member, ObneDor.EcoSun.Data.eTypPripadu)
         End If
     End Sub
 

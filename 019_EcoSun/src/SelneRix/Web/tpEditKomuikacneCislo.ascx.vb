@@ -9,7 +9,7 @@ Public Class tpEditKomunikacneCislo
     Private Sub SetNewObject(ByVal obj As XPObjectObneDor, ByVal rodicOid As String, ByVal member As String) Handles EditControl.SetNewObject
         If Not rodicOid Is Nothing Then
             ' member holds criteria text; with no matching number type, TypCisla becomes Nothing.
-            CType(obj, ObneDor.SelneRix.Data.tKomunikacneCislo).TypCisla = CType(Me.EditControl.uow, DevExpress.Xpo.Session).FindObject(Of ObneDor.SelneRix.Data.tTypCisla)(CriteriaOperator.Parse(member))
+            CType(obj, ObneDor.EcoSun.Data.tKomunikacneCislo).TypCisla = CType(Me.EditControl.uow, DevExpress.Xpo.Session).FindObject(Of ObneDor.EcoSun.Data.tTypCisla)(CriteriaOperator.Parse(member))
         End If
     End Sub
 

@@ -16,6 +16,7 @@ Public Class tpEditOrganizaciaPoznamka
 #End Region
 
 #Region "vlastnosti"
+#If False Then ' The explicit form of a WithEvents override, which the compiler refuses in source: the two handlers below say Handles instead.
     Public Overloads Overrides Property EditControl() As ucEdit
         Get
             Return MyBase.EditControl
@@ -39,19 +40,20 @@ Public Class tpEditOrganizaciaPoznamka
 
         End Set
     End Property
+#End If
 
 
 #End Region
 
 #Region "udalosti"
 
-    Private Sub EditControl_PoVytvoreniEditObject()
+    Private Sub EditControl_PoVytvoreniEditObject() Handles EditControl.PoVytvoreniEditObject
         ' The edit object exists here, so Poznamka can fill the editor.
         Me.EditControl.PriradRtfDoHtmlEdit(STR_UcHtmlEditor, CType(CType(Me.EditControl.EditObject, tOrganizacia).Poznamka, String))
 
     End Sub
 
-    Private Sub Page_PredCommitEditObject()
+    Private Sub Page_PredCommitEditObject() Handles EditControl.PredCommitEditObject
         ' Runs before commit so edited text reaches Poznamka before saving.
         CType(Me.EditControl.EditObject, tOrganizacia).Poznamka = CType(Me.EditControl.DajRtfzHtmlEdit(STR_UcHtmlEditor), String)
     End Sub
