@@ -594,7 +594,7 @@ Public Class StromObjectu
             Dim parentItemy As TreeListNode
             If (podpripady = False) Then
                 If itemePripady.Count > 1 Then
-                    parentItemy = createNodes(SessionEcoSun.Aktualna.DajTextPravnik("Prípady", Konstanty.STR_Spisy), "", "", -1, rootNode, Nothing, dajClasinfo(GetType(tPripad)))
+                    parentItemy = createNodes(SessionEcoSun.Aktualna.DajTextPravnik("Prípady", ObneDor.EcoSun.Data.Konstanty.STR_Spisy), "", "", -1, rootNode, Nothing, dajClasinfo(GetType(tPripad)))
                 Else
                     parentItemy = rootNode
                 End If
@@ -605,13 +605,13 @@ Public Class StromObjectu
             Dim lStateImageIndex As Integer = 5
             For Each itemPripad As tPripad In itemePripady
                 Select Case itemPripad.Typ
-                    Case eTypPripadu.Servisny
+                    Case eTypPripadu.Servis
                         typPripadu = "Servis"
                         lStateImageIndex = 7
-                    Case eTypPripadu.Obchodny
+                    Case eTypPripadu.Obchod
                         typPripadu = "Obchod"
                         lStateImageIndex = 6
-                    Case eTypPripadu.Projektovy
+                    Case eTypPripadu.Projekt
                         typPripadu = "Projekt"
                         lStateImageIndex = 5
                 End Select

@@ -61,12 +61,12 @@ Public Class tpEditProjekt
             Case "O"    'Base sa vytvara odvolanie v OP
                 Me.IconEdit = "~/Images/BO_Lead.png"
                 If Not IsPostBack Then
-                    Session(lTYPindex) = CInt(eTypPripadu.Odvolanie).ToString
+                    Session(lTYPindex) = CInt(eTypPripadu.Obchod).ToString
                 End If
             Case "S"    'Base sa vytvara servis v PP
                 Me.IconEdit = "~/Images/BO_servis.png"
                 If Not IsPostBack Then
-                    Session(lTYPindex) = CInt(eTypPripadu.Servisny).ToString
+                    Session(lTYPindex) = CInt(eTypPripadu.Servis).ToString
                 End If
         End Select
 
@@ -74,7 +74,7 @@ Public Class tpEditProjekt
 
         ' The "0_0_0" and "0_0_1" paths are layout positions, so reordering the form layout
         ' changes which captions get the lawyer text.
-        formlayout1.FindItemByPath("0_0_0").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_0_0").Caption, Konstanty.STR_Klient)
+        formlayout1.FindItemByPath("0_0_0").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_0_0").Caption, ObneDor.EcoSun.Data.Konstanty.STR_Klient)
         formlayout1.FindItemByPath("0_0_1").Caption = SessionEcoSun.Aktualna.DajTextPravnik(formlayout1.FindItemByPath("0_0_1").Caption, "Nadrad.spis")
 
         ' Callbacks skip this so the organisation and category picked through
@@ -135,9 +135,9 @@ Public Class tpEditProjekt
                 Case "P" 'Base sa vytvara projekt v PP
                     lProjekt.Typ = eTypPripadu.Projekt
                 Case "O" 'Base sa vytvara odvolanie v OP
-                    lProjekt.Typ = eTypPripadu.Odvolanie
+                    lProjekt.Typ = eTypPripadu.Obchod
                 Case "S" 'Base sa vytvara servis v PP
-                    lProjekt.Typ = eTypPripadu.Servisny
+                    lProjekt.Typ = eTypPripadu.Servis
             End Select
         End If
 
