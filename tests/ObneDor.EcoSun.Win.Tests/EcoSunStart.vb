@@ -90,12 +90,13 @@ Public NotInheritable Class EcoSunStart
             m.Mostiky.Add(eAplikaciaTypEcosun.EscDll, New EcoSun.Data.Esc.MostikDataEscDll)
             m.Mostiky.Add(eAplikaciaTypEcosun.PuDll, New EcoSun.Data.Pu.MostikDataPuDll)
             m.Mostiky.Add(eAplikaciaTypEcosun.FenrevelDll, New EcoSun.Data.Fenrevel.MostikDataFenrevelDll)
+            m.Mostiky.Add(eAplikaciaTypEcosun.MelvavelDll, New EcoSun.Data.Melvavel.MostikDataMelvavelDll)
             SetInstance(m)
         End Sub
     End Class
 
     ''' <summary>
-    ''' 039 MostikyWinMain under the same keys: the bridges of the module window parts in the build (016 Esc, 027 Esw);
+    ''' 039 MostikyWinMain under the same keys: the bridges of the module window parts in the build (016 Esc, 020 Melvavel, 027 Esw);
     ''' the keys of the modules whose windows are not in the build yet hold 014's base bridge (no windows of its own).
     ''' </summary>
     Private NotInheritable Class MostikyOkien
@@ -110,7 +111,7 @@ Public NotInheritable Class EcoSunStart
             m.Mostiky.Add(eAplikaciaTypEcosun.PuDll, New MostikWinPu)
             m.Mostiky.Add(eAplikaciaTypEcosun.JuDll, New MostikWinJu)
             m.Mostiky.Add(eAplikaciaTypEcosun.FenrevelDll, New MostikWinFenrevel)
-            m.Mostiky.Add(eAplikaciaTyp.Melvavel, New MostikWinMelvavel)
+            m.Mostiky.Add(eAplikaciaTypEcosun.MelvavelDll, New Global.ObneDor.EcoSun.Win.Melvavel.MostikWinMelvavelDll)
             SetInstance(m)
         End Sub
     End Class
