@@ -1,4 +1,4 @@
-Namespace My.Resources
+Namespace EcoSun.Win.Fenrevel.My.Resources
     
     '''<summary>
     '''  A strongly-typed resource class, for looking up localized strings, etc.

@@ -158,12 +158,12 @@ Partial Class BjSkenovanieMsgBoxOtazka
     End Sub
     Friend WithEvents BLayoutControlMain As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents Root As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents ucLKKNie As ObneDor.EcoSun.Win.Fenrevel.ucBarControlLowLevelKeyboard
+    Friend WithEvents ucLKKNie As ObneDor.EcoSun.Win.ucBarControlLowLevelKeyboard
     Friend WithEvents BLayoutControlItemLLKKoniec As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents SimpleLabelItemText As DevExpress.XtraLayout.SimpleLabelItem
-    Friend WithEvents ucLKKAno As ObneDor.EcoSun.Win.Fenrevel.ucBarControlLowLevelKeyboard
+    Friend WithEvents ucLKKAno As ObneDor.EcoSun.Win.ucBarControlLowLevelKeyboard
     Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
 End Class
 End Namespace

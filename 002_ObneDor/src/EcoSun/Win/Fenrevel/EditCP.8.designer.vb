@@ -27,16 +27,16 @@ Partial Class EditCP
     Friend WithEvents BTextEditVlICDPH As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents BLookUpEditVlBankovyUcet As ObneDor.Fw.Win.bLookUpEditXno
     Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents BSearchLookUpEditZakazka As ObneDor.EcoSun.Win.Fenrevel.bSearchLookUpEditLinqPripad
+    Friend WithEvents BSearchLookUpEditZakazka As ObneDor.EcoSun.Win.bSearchLookUpEditLinqPripad
     Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents LayoutControlGroupVycislenie As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents EmptySpaceItem6 As ObneDor.Fw.Win.bEmptySpaceItem
     Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BLookUpEditICDPH As ObneDor.EcoSun.Win.Fenrevel.bLookUpEditICDPH
+    Friend WithEvents BLookUpEditICDPH As ObneDor.EcoSun.Win.bLookUpEditICDPH
     Friend WithEvents BTextEditCOP As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents bCheckButtonZadavatVMene As ObneDor.Fw.Win.bCheckButton
     Friend WithEvents BTextEditDodaciePodmienky As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents ButtonEditKurz As ObneDor.EcoSun.Win.Fenrevel.bButtonEditKurz
+    Friend WithEvents ButtonEditKurz As ObneDor.EcoSun.Win.bButtonEditKurz
     Friend WithEvents BXtraTabControlCP As ObneDor.Fw.Win.bXtraTabControl
     Friend WithEvents BXtraTabPolozky As ObneDor.Fw.Win.bXtraTabPage
     Friend WithEvents BXtraTabSumar As ObneDor.Fw.Win.bXtraTabPage

@@ -970,7 +970,7 @@ Partial Class EditCennik
     Friend WithEvents BImgComBoxEditTypCennika As ObneDor.Fw.Win.bImageComboBoxEdit
     Friend WithEvents BTextEditNazov As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents UPanelGridPolozky As ObneDor.EcoSun.Win.Fenrevel.uPanelGridCennikPolozky
-    Friend WithEvents UPanelGridPartneri As ObneDor.EcoSun.Win.Fenrevel.uPanelGridPartneri
+    Friend WithEvents UPanelGridPartneri As ObneDor.SelneRix.Win.Fenrevel.uPanelGridPartneri
     Friend WithEvents BRepositoryItemCalcEdit2 As ObneDor.Fw.Win.bRepositoryItemCalcEdit
     Friend WithEvents BRepositoryItemCalcEdit1 As ObneDor.Fw.Win.bRepositoryItemCalcEdit
     Friend WithEvents BRepositoryItemCalcEdit3 As ObneDor.Fw.Win.bRepositoryItemCalcEdit

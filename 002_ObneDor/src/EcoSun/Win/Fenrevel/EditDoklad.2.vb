@@ -15,7 +15,7 @@ Partial Class EditDoklad
     Protected WithEvents pbLabelControlTypDokladu As ObneDor.Fw.Win.bLabel
     Protected WithEvents puPanelGridPol As ObneDor.EcoSun.Win.Fenrevel.uPanelGridPol
     Protected WithEvents puPanelGridObjednavky As ObneDor.EcoSun.Win.Fenrevel.uPanelGridObjednavkyFS
-    Protected WithEvents puPanelGridDodacieListy As ObneDor.EcoSun.Win.Fenrevel.uPanelGridNapojeneDLFS
+    Protected WithEvents puPanelGridDodacieListy As ObneDor.SelneRix.Win.Fenrevel.uPanelGridNapojeneDLFS
     Protected WithEvents pbtnObjednavky As ObneDor.Fw.Win.bSimpleButton
     Protected WithEvents pbtnDodacieListy As ObneDor.Fw.Win.bSimpleButton
     Protected WithEvents pbtnAutomatickyVyplnit As ObneDor.Fw.Win.bSimpleButton
@@ -53,7 +53,7 @@ Partial Class EditDoklad
     Public WithEvents pBCheckEditKatalog As ObneDor.Fw.Win.bCheckEdit
     Public WithEvents pBCalcEditKoeficient1 As ObneDor.Fw.Win.bCalcEdit
     Public WithEvents pBCalcEditKoeficient2 As ObneDor.Fw.Win.bCalcEdit
-    Public WithEvents pUPanelOsoba As ObneDor.EcoSun.Win.Fenrevel.uPanelDokladOsoba
+    Public WithEvents pUPanelOsoba As ObneDor.EcoSun.Win.uPanelDokladOsoba
     Public WithEvents pbTextEditDopravcaMeno As ObneDor.Fw.Win.bTextEdit
     Public WithEvents pbTextEditDopravcaMobil As ObneDor.Fw.Win.bTextEdit
     Public WithEvents pbTextEditSPZ As ObneDor.Fw.Win.bTextEdit

@@ -96,7 +96,7 @@ Partial Class EditDokladExterny
     Public WithEvents pBTextEditCMZaklad As Fw.Win.bCalcEditBold
     Public WithEvents pBTextEditCelkom As Fw.Win.bCalcEditBold
     Public WithEvents pBTextEditCMCelkom As Fw.Win.bCalcEditBold
-    Public WithEvents pBLookUpEditICDPH As ObneDor.EcoSun.Win.Fenrevel.bLookUpEditICDPH
+    Public WithEvents pBLookUpEditICDPH As ObneDor.EcoSun.Win.bLookUpEditICDPH
     Public WithEvents pBTextEditVlICDPH As Fw.Win.bTextEdit
     Public WithEvents pBTextEditKS As Fw.Win.bTextEdit
     Public WithEvents pBTextEditCOP As Fw.Win.bTextEdit

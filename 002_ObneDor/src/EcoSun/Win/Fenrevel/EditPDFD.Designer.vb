@@ -19,12 +19,12 @@ Partial Class EditPDFD
     Friend WithEvents BDateEdit3 As ObneDor.Fw.Win.bDateEdit
     Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
     Friend WithEvents BCheckEditDobropis As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BLookUpEditICDPH As ObneDor.EcoSun.Win.Fenrevel.bLookUpEditICDPH
+    Friend WithEvents BLookUpEditICDPH As ObneDor.EcoSun.Win.bLookUpEditICDPH
     Friend WithEvents BTextEditVlICDPH As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents LayoutControlItem22 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BTextEditCOP As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents BLookUpEditXpcHS As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BSearchLookUpEditZakazka As ObneDor.EcoSun.Win.Fenrevel.bSearchLookUpEditLinqPripad
+    Friend WithEvents BSearchLookUpEditZakazka As ObneDor.EcoSun.Win.bSearchLookUpEditLinqPripad
     Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents BLookUpEditBankovyUcet As ObneDor.Fw.Win.bLookUpEditXno
     Friend WithEvents BLookUpEditUcetFA As ObneDor.Fw.Win.bLookUpEditXpc
@@ -38,7 +38,7 @@ Partial Class EditPDFD
     Friend WithEvents BSearchLookUpPartner As ObneDor.Fw.Win.bSearchLookUpEditLinq
     Friend WithEvents BSearchLookUpEditXno1View As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents BTextEditKV As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents ButtonEditKurz As ObneDor.EcoSun.Win.Fenrevel.bButtonEditKurz
+    Friend WithEvents ButtonEditKurz As ObneDor.EcoSun.Win.bButtonEditKurz
     Friend WithEvents BTextEditPopis As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents XtraTabControl1 As ObneDor.Fw.Win.bXtraTabControl
     Friend WithEvents TabPagePolozky As ObneDor.Fw.Win.bXtraTabPage

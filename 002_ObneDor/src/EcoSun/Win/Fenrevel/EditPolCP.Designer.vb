@@ -29,7 +29,7 @@ Partial Class EditPolCP
     Friend WithEvents UPanelZlavy1 As uPanelZlavy
     Friend WithEvents GroupZlavy As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLookUpEditDph As ObneDor.EcoSun.Win.Fenrevel.bLookUpEditDphPol
+    Friend WithEvents BLookUpEditDph As ObneDor.EcoSun.Win.bLookUpEditDphPol
     Friend WithEvents lblMJ As ObneDor.Fw.Win.bLabel
     Friend WithEvents BCalcEditKusyMJ As ObneDor.Fw.Win.bCalcEdit
     Friend WithEvents lblZaMj As ObneDor.Fw.Win.bLabel

@@ -872,7 +872,7 @@ Partial Class EditPolDoplnujuceUdajeVI
     Friend WithEvents BLayoutControlItemNazov As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BSimpleButtonSarze As ObneDor.Fw.Win.bSimpleButton
     Friend WithEvents laySarze As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents bSearchLookUpEditZakazka As ObneDor.EcoSun.Win.Fenrevel.bSearchLookUpEditLinqPripad
+    Friend WithEvents bSearchLookUpEditZakazka As ObneDor.EcoSun.Win.bSearchLookUpEditLinqPripad
     Friend WithEvents BSearchLookUpEditLinq1View As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents bLayZakazka As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents BCalcEditCena As ObneDor.EcoSun.Win.Fenrevel.bCalcEditPC

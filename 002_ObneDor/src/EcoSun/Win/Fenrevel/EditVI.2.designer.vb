@@ -52,7 +52,7 @@ Partial Class EditVI
     Friend WithEvents BSearchLookUpEditLinq2View As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents LayoutControlItemPrac As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents SplitterItemPolozky As ObneDor.Fw.Win.bSplitterItem
-    Friend WithEvents BSearchLookUpEditZakazka1 As ObneDor.EcoSun.Win.Fenrevel.bSearchLookUpEditLinqPripad
+    Friend WithEvents BSearchLookUpEditZakazka1 As ObneDor.EcoSun.Win.bSearchLookUpEditLinqPripad
     Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents layoutZakazka As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem8 As DevExpress.XtraLayout.EmptySpaceItem

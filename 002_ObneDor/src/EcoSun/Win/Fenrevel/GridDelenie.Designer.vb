@@ -9,7 +9,7 @@ Imports ObneDor.Fw.Win
 Namespace EcoSun.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class GridDelenie
-    Inherits ObneDor.Fw.Win.bXtraFormEcoSun
+    Inherits ObneDor.EcoSun.Win.bXtraFormEcoSun
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

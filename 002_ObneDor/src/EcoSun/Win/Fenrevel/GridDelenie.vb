@@ -4,7 +4,7 @@ Imports ObneDor.Fw.Win
 
 Namespace EcoSun.Win.Fenrevel
 Public Class GridDelenie
-    Inherits ObneDor.Fw.Win.bXtraFormEcoSun
+    Inherits ObneDor.EcoSun.Win.bXtraFormEcoSun
 
     Private _ModulLock As ObneDor.Fw.Base.eAplikaciaTyp = ObneDor.Fw.Base.eAplikaciaTyp.gUpraceni
 

@@ -34,7 +34,7 @@ Partial Public Class GridEtikety
 
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
-    Friend WithEvents UPanelEtikety1 As Fenrevel.uPanelEtikety
+    Friend WithEvents UPanelEtikety1 As ObneDor.SelneRix.Win.Fenrevel.uPanelEtikety
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BLookUpEditTypVyberu As ObneDor.Fw.Win.bImageComboBoxEdit
     Friend WithEvents BTextEditKusyNavyse As ObneDor.Fw.Win.bTextEdit

@@ -102,7 +102,7 @@ Public Class GridKarta
         UPanelGridKarta.NemenitSelection = False
     End Sub
 
-    Public Sub SetNewFenrevel(lGridFormParametre As Win.GridFormParametre)
+    Public Sub SetNewFenrevel(lGridFormParametre As ObneDor.Fw.Win.GridFormParametre)
 
         GridFormParam = lGridFormParametre
         ' ParentObject must be a tDoklad or Nothing, or DirectCast throws.
@@ -316,7 +316,7 @@ Public Class GridKarta
         LayoutUpgradeReset(sender, e)
     End Sub
 
-    Sub New(pAplikaciaWin As AplikaciaWin, lGridFormParametre As Win.GridFormParametre)
+    Sub New(pAplikaciaWin As AplikaciaWin, lGridFormParametre As ObneDor.Fw.Win.GridFormParametre)
         MyBase.New(pAplikaciaWin, lGridFormParametre)
 
         InitializeComponent()

@@ -195,7 +195,7 @@ Partial Class GridMaterialovaPotreba
 
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridVP As ObneDor.EcoSun.Win.Fenrevel.uPanelGridMaterialovaPotreba
+    Friend WithEvents UPanelGridVP As ObneDor.SelneRix.Win.Fenrevel.uPanelGridMaterialovaPotreba
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents SplitterItem1 As DevExpress.XtraLayout.SplitterItem
     Friend WithEvents BXtraTabControl1 As ObneDor.Fw.Win.bXtraTabControl

@@ -264,7 +264,7 @@ Partial Class GridObvofenBalenie
     Friend WithEvents BLayoutControlMain As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents Root As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents uPanelGridPolozky As ObneDor.Fw.Win.uPanelGrid
-    Friend WithEvents UPanelGridVE As ObneDor.EcoSun.Win.Fenrevel.uPanelGridObvofenBalenie
+    Friend WithEvents UPanelGridVE As ObneDor.SelneRix.Win.Fenrevel.uPanelGridObvofenBalenie
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlGroupPolozky As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup

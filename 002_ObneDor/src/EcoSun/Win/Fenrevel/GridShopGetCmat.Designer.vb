@@ -110,7 +110,7 @@ Partial Class GridShopGetCmat
 
   Friend WithEvents BLayoutControl1 As bLayoutControl
   Friend WithEvents LayoutControlGroup1 As bLayoutControlGroup
-  Friend WithEvents uPanelGridShopGetCmat As EcoSun.Win.Fenrevel.uPanelGridShopGetCmat
+  Friend WithEvents uPanelGridShopGetCmat As ObneDor.SelneRix.Win.Fenrevel.uPanelGridShopGetCmat
   Friend WithEvents LayoutControlItem1 As bLayoutControlItem
 End Class
 End Namespace

@@ -2,7 +2,7 @@ Namespace EcoSun.Win.Fenrevel
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class GridSkladovePozicieDoklad
-    Inherits ObneDor.EcoSun.Win.Fenrevel.bXtraFormEcoSun
+    Inherits ObneDor.EcoSun.Win.bXtraFormEcoSun
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

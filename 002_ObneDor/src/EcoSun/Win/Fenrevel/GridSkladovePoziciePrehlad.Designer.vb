@@ -1,7 +1,7 @@
 Namespace EcoSun.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class GridSkladovePoziciePrehlad
-    Inherits ObneDor.Fw.Win.bXtraFormEcoSun
+    Inherits ObneDor.EcoSun.Win.bXtraFormEcoSun
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -116,7 +116,7 @@ Partial Class GridVyberVykonoveNormy
 
     Friend WithEvents BLayoutControlMain As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents LayoutControlGroupMain As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents PanelGridVN As ObneDor.EcoSun.Win.Fenrevel.uPanelGridVykonovaNorma
+    Friend WithEvents PanelGridVN As ObneDor.SelneRix.Win.Fenrevel.uPanelGridVykonovaNorma
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
 End Class
 End Namespace

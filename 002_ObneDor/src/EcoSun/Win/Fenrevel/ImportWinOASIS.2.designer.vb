@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Fenrevel
 Partial Class ImportWinOASIS
-    Inherits ObneDor.EcoSun.Win.Fenrevel.ImportWinVfp
+    Inherits ObneDor.EcoSun.Win.ImportWinVfp
 
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup

@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Fenrevel
 Partial Class ImportWinOASIS
-    Inherits ObneDor.EcoSun.Win.Fenrevel.ImportWinVfp
+    Inherits ObneDor.EcoSun.Win.ImportWinVfp
 
     Friend WithEvents BSimpleButton26 As Fw.Win.bSimpleButton
     Private WithEvents btnParamDokladov As bButtonImport

@@ -12,7 +12,7 @@ Imports ObneDor.NmvsApiClient
 Namespace EcoSun.Win.Fenrevel
 <Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class ImportWinOASIS
-    Inherits ObneDor.EcoSun.Win.Fenrevel.ImportWinVfp
+    Inherits ObneDor.EcoSun.Win.ImportWinVfp
 
     ''' <summary>
     ''' The class carries the DesignerGenerated attribute, so the Windows Forms designer rewrites

@@ -325,7 +325,7 @@ Partial Class KatalogCennikTlac
     Friend WithEvents BSimpleButtonTlac As ObneDor.Fw.Win.bSimpleButton
     Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BLayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents UPanelGridCennik As ObneDor.EcoSun.Win.Fenrevel.uPanelGridCennikTlac
+    Friend WithEvents UPanelGridCennik As ObneDor.SelneRix.Win.Fenrevel.uPanelGridCennikTlac
     Friend WithEvents BLayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents PopupContainerEditCena As DevExpress.XtraEditors.PopupContainerEdit
     Friend WithEvents BLayoutControlItemCena As ObneDor.Fw.Win.bLayoutControlItem

@@ -11,7 +11,7 @@ Imports ObneDor.EcoSun.Win.Pu
 Namespace EcoSun.Win.Fenrevel
 
     Partial Public Class MostikWinFenrevelDll
-        Inherits ObneDor.EcoSun.Win.Fenrevel.MostikWinFenrevel
+        Inherits ObneDor.EcoSun.Win.MostikWinFenrevel
         Implements IDisposable
 
         Private Sub VysporiadatUhradyPF(lAplikaciaWin As ObneDor.Fw.Win.AplikaciaWin, lMostikParams As ObneDor.Fw.Win.MostikParams)

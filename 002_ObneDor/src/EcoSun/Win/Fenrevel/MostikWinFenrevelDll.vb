@@ -19,7 +19,7 @@ Imports ObneDor.EcoSun.Win
 
 Namespace EcoSun.Win.Fenrevel
     Partial Public Class MostikWinFenrevelDll
-        Inherits ObneDor.EcoSun.Win.Fenrevel.MostikWinFenrevel
+        Inherits ObneDor.EcoSun.Win.MostikWinFenrevel
         Implements IDisposable
 
         ''' <summary>

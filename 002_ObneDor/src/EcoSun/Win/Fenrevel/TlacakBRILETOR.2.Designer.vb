@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class TlacakBRILETOR
-    Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     Class TempStav
         Public Property Oid As Guid

@@ -1,7 +1,7 @@
 Namespace EcoSun.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class TlacakCenDopParametre
-    Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakBase
+    Inherits ObneDor.EcoSun.Win.TlacakBase
 
     'UserControl prepisuje metódu Dispose, aby vyčistila zoznam komponentov.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -1,8 +1,8 @@
 Imports DevExpress.XtraEditors.Controls
 
 Namespace EcoSun.Win.Fenrevel
-Public Class TlacakCenDopParametre : Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakBase
-    Implements ObneDor.EcoSun.Win.Fenrevel.iTlacDokladu
+Public Class TlacakCenDopParametre : Inherits ObneDor.EcoSun.Win.TlacakBase
+    Implements ObneDor.EcoSun.Win.iTlacDokladu
     Dim ParaTlaDoklo As ObneDor.EcoSun.Data.tParTlacDokladCenDop  'Pomocná premenná na params
     Public Sub New()
         ' Volanie metódy InitializeComponent je vyžadované pre Návrhára komponentiek

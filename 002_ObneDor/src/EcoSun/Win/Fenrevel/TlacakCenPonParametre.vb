@@ -5,7 +5,7 @@ Imports ObneDor.Fw.Win
 
 Namespace EcoSun.Win.Fenrevel
 Public Class TlacakCenPonParametre
-    Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakBase
+    Inherits ObneDor.EcoSun.Win.TlacakBase
     Implements iTlacDokladu
 #Region " Windows Form Designer generated code "
 

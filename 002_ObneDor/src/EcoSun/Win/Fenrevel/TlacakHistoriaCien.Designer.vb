@@ -1,7 +1,7 @@
 Namespace EcoSun.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class TlacakHistoriaCien
-    Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     'UserControl overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

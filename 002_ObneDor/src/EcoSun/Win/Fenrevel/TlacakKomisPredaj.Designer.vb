@@ -406,7 +406,7 @@ Partial Class TlacakKomisPredaj
     Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents UPanelVyberObdobia1 As ObneDor.EcoSun.Win.Fenrevel.uPanelVyberObdobia
+    Friend WithEvents UPanelVyberObdobia1 As ObneDor.EcoSun.Win.uPanelVyberObdobia
     Friend WithEvents LayoutControlItemPanel As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem14 As ObneDor.Fw.Win.bEmptySpaceItem
     Friend WithEvents BCheckEditInternyPohyb As ObneDor.Fw.Win.bCheckEdit

@@ -9,7 +9,7 @@ Namespace EcoSun.Win.Fenrevel
 ''' </summary>
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class TlacakMzdovyListok
-    Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer

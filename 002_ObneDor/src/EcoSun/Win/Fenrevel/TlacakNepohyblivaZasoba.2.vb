@@ -1,5 +1,5 @@
 Namespace EcoSun.Win.Fenrevel
-Partial Public Class TlacakNepohyblivaZasoba : Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakEcoSun
+Partial Public Class TlacakNepohyblivaZasoba : Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     Public Sub New()
         Me.AplikaciaData = Me.oAplikaciaWin.AplikaciaData

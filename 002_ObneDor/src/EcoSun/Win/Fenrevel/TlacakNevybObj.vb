@@ -21,7 +21,7 @@ Namespace EcoSun.Win.Fenrevel
 ''' </summary>
 Public Class TlacakNevybObj
 
-    Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     ''' <summary>
     ''' Evaluated when the instance is created. DirectCast throws if oAplikaciaWin is not an

@@ -44,7 +44,7 @@ Public Class TlacakODPFV
         Return NazovRepx
     End Function
 
-    Public Overrides Function Tlac(ByVal odkial As TlacakBase.eGroupNastavenieTlace, ByVal cotlacim As TlacakBase.eTypTlace) As Boolean
+    Public Overrides Function Tlac(ByVal odkial As ObneDor.EcoSun.Win.eGroupNastavenieTlace, ByVal cotlacim As ObneDor.EcoSun.Win.eTypTlace) As Boolean
 
         Dim ReportHelper = New ReportHelperEcoSun(Me, eIDTlacitka.ID_VYTVOR)
 

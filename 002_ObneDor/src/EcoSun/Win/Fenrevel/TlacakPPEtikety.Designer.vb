@@ -1,7 +1,7 @@
 Namespace EcoSun.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class TlacakPPEtikety
-    Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakBase
+    Inherits ObneDor.EcoSun.Win.TlacakBase
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

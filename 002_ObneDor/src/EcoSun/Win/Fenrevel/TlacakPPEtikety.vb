@@ -10,7 +10,7 @@ Imports ObneDor.Fw.Base
 Namespace EcoSun.Win.Fenrevel
 
 Public Class TlacakPPEtikety
-    Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakBase
+    Inherits ObneDor.EcoSun.Win.TlacakBase
 
     Private ParametreEtikety As ObneDor.EcoSun.Data.Fenrevel.tParEtikety  'parametre pre tlac etikiet
     Private Kolekcia As ObneDor.Fw.Data.XPCollectionSun

@@ -138,7 +138,7 @@ Namespace EcoSun.Win.Fenrevel
         End Sub
 #End Region
 
-        Public Overrides Function Tlac(odkial As ObneDor.EcoSun.Data.eGroupNastavenieTlace, cotlacim As Fw.Win.eTypTlace) As Boolean
+        Public Overrides Function Tlac(odkial As ObneDor.EcoSun.Win.eGroupNastavenieTlace, cotlacim As ObneDor.EcoSun.Win.eTypTlace) As Boolean
             If Not PredTlac(eGroupNastavenieTlace.NeplatiSa, cotlacim) Then Return False
 
             Try

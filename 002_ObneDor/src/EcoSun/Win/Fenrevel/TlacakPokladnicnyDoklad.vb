@@ -83,7 +83,7 @@ Public Class TlacakPokladnicnyDoklad
         BRadioGroupDruhZostavyPD.SelectedIndex = 0
     End Sub
 
-    Public Overrides Function Tlac(ByVal odkial As Fw.Win.eGroupNastavenieTlace, ByVal lcotlacim As eTypTlace) As Boolean
+    Public Overrides Function Tlac(ByVal odkial As ObneDor.EcoSun.Win.eGroupNastavenieTlace, ByVal lcotlacim As eTypTlace) As Boolean
         Dim lPokladnicnyDokladPol As tPokladnicnyDokladPol
         lPokladnicnyDokladPol = DajPokladnicnyDokladPol()
         If lPokladnicnyDokladPol Is Nothing Then

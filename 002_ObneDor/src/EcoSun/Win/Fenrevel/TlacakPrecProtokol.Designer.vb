@@ -1,7 +1,7 @@
 Namespace EcoSun.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class TlacakPrecProtokol
-    Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakEcoSunZGridu
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSunZGridu
 
     'UserControl overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()>

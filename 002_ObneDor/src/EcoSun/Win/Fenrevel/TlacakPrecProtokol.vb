@@ -10,7 +10,7 @@ Imports ObneDor.EcoSun.Data
 
 Namespace EcoSun.Win.Fenrevel
 Public Class TlacakPrecProtokol
-    Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakEcoSunZGridu
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSunZGridu
 
     Private parametreTlace As tParTlacPrecProtokol
 

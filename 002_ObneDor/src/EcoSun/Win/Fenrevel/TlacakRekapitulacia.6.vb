@@ -11,7 +11,7 @@ Imports ObneDor.Fw.Win
 
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class TlacakRekapitulacia
-    Inherits ObneDor.EcoSun.Win.Base.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     'Class for Custom Report Parnameters
     Public Class MyReportParObjEcoSun

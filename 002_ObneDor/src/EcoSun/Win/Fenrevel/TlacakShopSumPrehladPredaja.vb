@@ -11,14 +11,14 @@ Imports ObneDor.Fw.Win
 
 Namespace EcoSun.Win.Fenrevel
 Public Class TlacakShopSumPrehladPredaja
-    Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     Public Sub New()
         ' This call is required by the designer.
         InitializeComponent()
     End Sub
 
-    Public Sub New(ByVal lParamParEcoSun As ObneDor.EcoSun.Win.Fenrevel.TlacakParametreEcoSun, ByVal lstruTlacakTree As ObneDor.EcoSun.Win.Fenrevel.TlacakForm.TlacakTreeItem, ByVal lAplikaciaWinEcoSun As AplikaciaWinEcoSun)
+    Public Sub New(ByVal lParamParEcoSun As ObneDor.EcoSun.Win.TlacakParametreEcoSun, ByVal lstruTlacakTree As ObneDor.EcoSun.Win.TlacakTreeItem, ByVal lAplikaciaWinEcoSun As AplikaciaWinEcoSun)
         MyBase.New(lParamParEcoSun, lstruTlacakTree, lAplikaciaWinEcoSun)
         ' The panel may be Nothing. Filters and the heading then skip the panel-based conditions,
         ' but PoShowGroup requires it.
@@ -30,7 +30,7 @@ Public Class TlacakShopSumPrehladPredaja
     Private panelPredaja As ObneDor.EcoSun.Win.Fenrevel.uPanelGridShopPredaj
     Private lrpt As ObneDor.Fw.Win.ReportPrehladBase = Nothing
 
-    Public Overrides Function Tlac(ByVal TypTlace As eGroupNastavenieTlace, ByVal TypDokumentuTlace As ObneDor.EcoSun.Win.Fenrevel.eTypTlace) As Boolean
+    Public Overrides Function Tlac(ByVal TypTlace As eGroupNastavenieTlace, ByVal TypDokumentuTlace As ObneDor.EcoSun.Win.eTypTlace) As Boolean
         ' Each print builds a new unit of work and collection. The summary object and the receipts
         ' query in PripravMainKolekciu use this Uow.
         Uow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaDataEcoSun)

@@ -1,7 +1,7 @@
 Namespace EcoSun.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class TlacakSkladovaPozicia
-    Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     'NOTE: The following procedure is required by the Component Designer
     'It can be modified using the Component Designer.  

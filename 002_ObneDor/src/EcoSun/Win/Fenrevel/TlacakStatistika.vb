@@ -7,7 +7,7 @@ Imports ObneDor.EcoSun.Data.Fenrevel
 Namespace EcoSun.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class TlacakStatistika
-    Inherits ObneDor.EcoSun.Win.Fenrevel.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer

@@ -23,7 +23,7 @@ Public Class TlacakVykonNorma
     ''' <summary>
     ''' Prints only when the tree node's parent index is 401; any other index returns False.
     ''' </summary>
-    Public Overrides Function Tlac(ByVal odkial As Fw.Win.ReportHelper.eGroupNastavenieTlace, ByVal cotlacim As ReportParObj.eTypTlace) As Boolean
+    Public Overrides Function Tlac(ByVal odkial As ObneDor.EcoSun.Win.eGroupNastavenieTlace, ByVal cotlacim As ObneDor.EcoSun.Win.eTypTlace) As Boolean
         Dim oReportHelper As New ReportHelperEcoSun(Me, {Fw.Win.eIDTlacitka.TlacPr_Naspat})
         tempDirectory = oAplikaciaWin.AplikaciaData.Cesty.DefaultDir(Fw.Base.Cesty.eTypDefault.DefTlaceRep)
         Dim lPR As New ReportParObjEcoSun

@@ -79,7 +79,7 @@ Public Class TlacakVyrobnyPrikaz
     ''' The type and collection are prepared before the base print runs. Returns False only when the
     ''' node index has no report assigned.
     ''' </summary>
-    Public Overrides Function Tlac(ByVal odkial As TlacakBase.eGroupNastavenieTlace, ByVal lcotlacim As eTypTlace) As Boolean
+    Public Overrides Function Tlac(ByVal odkial As ObneDor.EcoSun.Win.eGroupNastavenieTlace, ByVal lcotlacim As eTypTlace) As Boolean
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
         ' The collection's row type must match what PripravKolekciuNaTlac returns for the same
         ' node.

@@ -82,7 +82,7 @@ Partial Public Class TlacakZoznamPohybovFADL
     ''' The report names here must match those in ChcemPridatVlastne, or a user's own layout would
     ''' be saved under a different name from the one printed.
     ''' </summary>
-    Public Overrides Function Tlac(ByVal odkial As ObneDor.EcoSun.eGroupNastavenieTlace, ByVal cotlacim As ObneDor.EcoSun.eTypTlace) As Boolean
+    Public Overrides Function Tlac(ByVal odkial As ObneDor.EcoSun.Win.eGroupNastavenieTlace, ByVal cotlacim As ObneDor.EcoSun.Win.eTypTlace) As Boolean
         ' Both collections are assigned before MyBase.Tlac is called, so they are already set for
         ' this report kind when the base runs.
         TypCollection = DajTypKolekcie()

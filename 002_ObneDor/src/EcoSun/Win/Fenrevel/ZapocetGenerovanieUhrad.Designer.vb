@@ -344,7 +344,7 @@ Partial Class ZapocetGenerovanieUhrad
     Friend WithEvents LayoutControlItemDatum As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlItemCislo As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents ButtonEditKurz As ObneDor.EcoSun.Win.Fenrevel.bButtonEditKurz
+    Friend WithEvents ButtonEditKurz As ObneDor.EcoSun.Win.bButtonEditKurz
     Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
 End Class
 End Namespace

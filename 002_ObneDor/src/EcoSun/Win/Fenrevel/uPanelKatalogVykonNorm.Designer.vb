@@ -167,7 +167,7 @@ Partial Class uPanelKatalogVykonNorm
     End Sub
     Friend WithEvents BLayoutControlKatalogVykonNorm As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridVykonovaNorma1 As ObneDor.EcoSun.Win.Fenrevel.uPanelGridVykonovaNorma
+    Friend WithEvents UPanelGridVykonovaNorma1 As ObneDor.SelneRix.Win.Fenrevel.uPanelGridVykonovaNorma
     Friend WithEvents LayoutControlItem24 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
     Friend WithEvents BCalcEditTolerancia As ObneDor.Fw.Win.bCalcEdit

@@ -1,9 +1,9 @@
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class EditCP
-    Inherits ObneDor.SelneRix.Win.Fenrevel.EditDokladExterny
+    Inherits ObneDor.EcoSun.Win.Fenrevel.EditDokladExterny
 
     'Required by the designer
     Private components As System.ComponentModel.IContainer
@@ -33,16 +33,16 @@ Partial Public Class EditCP
     Friend WithEvents BTextEditVlICDPH As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents BLookUpEditVlBankovyUcet As ObneDor.Fw.Win.bLookUpEditXno
     Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents BSearchLookUpEditZakazka As ObneDor.SelneRix.Win.Fenrevel.bSearchLookUpEditLinqPripad
+    Friend WithEvents BSearchLookUpEditZakazka As ObneDor.EcoSun.Win.bSearchLookUpEditLinqPripad
     Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents LayoutControlGroupVycislenie As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents EmptySpaceItem6 As ObneDor.Fw.Win.bEmptySpaceItem
     Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BLookUpEditICDPH As ObneDor.SelneRix.Win.Fenrevel.bLookUpEditICDPH
+    Friend WithEvents BLookUpEditICDPH As ObneDor.EcoSun.Win.bLookUpEditICDPH
     Friend WithEvents BTextEditCOP As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents bCheckButtonZadavatVMene As ObneDor.Fw.Win.bCheckButton
     Friend WithEvents BTextEditDodaciePodmienky As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents ButtonEditKurz As ObneDor.SelneRix.Win.Fenrevel.bButtonEditKurz
+    Friend WithEvents ButtonEditKurz As ObneDor.EcoSun.Win.bButtonEditKurz
     Friend WithEvents BXtraTabControlCP As ObneDor.Fw.Win.bXtraTabControl
     Friend WithEvents BXtraTabPolozky As ObneDor.Fw.Win.bXtraTabPage
     Friend WithEvents BXtraTabSumar As ObneDor.Fw.Win.bXtraTabPage
@@ -110,7 +110,7 @@ Partial Public Class EditCP
     Friend WithEvents EmptySpaceItem14 As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents BTextEditOdberZlava As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents BLayoutControlItemOdberZlava As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents UPanelKontaktnaOsoba As ObneDor.SelneRix.Win.Fenrevel.uPanelDokladOsoba
+    Friend WithEvents UPanelKontaktnaOsoba As ObneDor.EcoSun.Win.uPanelDokladOsoba
     Friend WithEvents BLayoutKontaktnaOsoba As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BLookUpEditKat1 As ObneDor.Fw.Win.bLookUpEditXpc
     Friend WithEvents LayoutControlItem13 As DevExpress.XtraLayout.LayoutControlItem

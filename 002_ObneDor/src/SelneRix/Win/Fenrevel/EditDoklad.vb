@@ -6,7 +6,7 @@ Imports DevExpress.Xpo
 Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Base
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditDoklad
     Inherits ObneDor.Fw.Win._frmEditDetail
 

@@ -6,7 +6,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.SelneRix.Win
 Imports System.ComponentModel
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditOVPFD
     Inherits EditDokladExterny
 

@@ -7,7 +7,7 @@ Imports ObneDor.Fw.Base
 Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 
 Partial Public Class EditPol
     Inherits _frmEditDetail

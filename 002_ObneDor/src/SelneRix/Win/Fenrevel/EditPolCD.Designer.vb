@@ -1,7 +1,7 @@
 Namespace SelneRix.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class EditPolCD
-    Inherits ObneDor.SelneRix.Win.Fenrevel.EditPol
+    Inherits ObneDor.EcoSun.Win.Fenrevel.EditPol
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -1213,10 +1213,10 @@ Partial Class EditPolCD
     End Sub
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents BCalcEditCena As ObneDor.SelneRix.Win.Fenrevel.bCalcEditPC
+    Friend WithEvents BCalcEditCena As ObneDor.EcoSun.Win.Fenrevel.bCalcEditPC
     Friend WithEvents BCalcEditKusy As ObneDor.Fw.Win.bCalcEdit
     Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents BSearchLookUpEditKarta As ObneDor.SelneRix.Win.Fenrevel.bSearchLookUpEditKarta
+    Friend WithEvents BSearchLookUpEditKarta As ObneDor.EcoSun.Win.Fenrevel.bSearchLookUpEditKarta
     Friend WithEvents GridView5 As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents BLookUpEditXpcSklad As ObneDor.Fw.Win.bLookUpEditXpc
     Friend WithEvents BTextEditNazov As ObneDor.Fw.Win.bTextEdit
@@ -1224,14 +1224,14 @@ Partial Class EditPolCD
     Friend WithEvents GroupPolozka As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents GroupText As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents BLookUpEditMJ As ObneDor.Fw.Win.bLookUpEdit
-    Friend WithEvents BCalcEditCenaDPH As ObneDor.SelneRix.Win.Fenrevel.bCalcEditPC
-    Friend WithEvents BCalcEditCenaZah As ObneDor.SelneRix.Win.Fenrevel.bCalcEditPC
-    Friend WithEvents BCalcEditCenaDPHZah As ObneDor.SelneRix.Win.Fenrevel.bCalcEditPC
+    Friend WithEvents BCalcEditCenaDPH As ObneDor.EcoSun.Win.Fenrevel.bCalcEditPC
+    Friend WithEvents BCalcEditCenaZah As ObneDor.EcoSun.Win.Fenrevel.bCalcEditPC
+    Friend WithEvents BCalcEditCenaDPHZah As ObneDor.EcoSun.Win.Fenrevel.bCalcEditPC
     Friend WithEvents BCalcEditSumaBez As ObneDor.Fw.Win.bCalcEdit
     Friend WithEvents BCalcEditSumaDPH As ObneDor.Fw.Win.bCalcEdit
     Friend WithEvents BCalcEditSumaBezZah As ObneDor.Fw.Win.bCalcEdit
     Friend WithEvents BCalcEditSumaDPHZah As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BLookUpEditDph As ObneDor.SelneRix.Win.Fenrevel.bLookUpEditDphPol
+    Friend WithEvents BLookUpEditDph As ObneDor.EcoSun.Win.bLookUpEditDphPol
     Friend WithEvents lblMJ As ObneDor.Fw.Win.bLabel
     Friend WithEvents BCalcEditKusyMJ As ObneDor.Fw.Win.bCalcEdit
     Friend WithEvents lblZaMj As ObneDor.Fw.Win.bLabel
@@ -1239,7 +1239,7 @@ Partial Class EditPolCD
     Friend WithEvents RTFpanelPol As ObneDor.Fw.Win.RTFpanel
     Friend WithEvents LayoutControlItem21 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BButtonEditVyhladat As ObneDor.Fw.Win.bButtonEdit
-    Friend WithEvents bSearchLookUpEditZakazka As ObneDor.SelneRix.Win.Fenrevel.bSearchLookUpEditLinqPripad
+    Friend WithEvents bSearchLookUpEditZakazka As ObneDor.EcoSun.Win.bSearchLookUpEditLinqPripad
     Friend WithEvents BSearchLookUpEditLinq1View As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents BCalcEditSumaDoklBez As ObneDor.Fw.Win.bCalcEditBold
     Friend WithEvents BCalcEditSumaDoklDPH As ObneDor.Fw.Win.bCalcEditBold

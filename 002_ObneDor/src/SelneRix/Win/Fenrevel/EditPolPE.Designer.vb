@@ -1,9 +1,9 @@
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class EditPolPE
-    Inherits ObneDor.SelneRix.Win.Fenrevel.EditPol
+    Inherits ObneDor.EcoSun.Win.Fenrevel.EditPol
 
     'Vyžaduje sa Návrhárom formulárov systému Windows
     Private components As System.ComponentModel.IContainer
@@ -38,7 +38,7 @@ Partial Class EditPolPE
     Friend WithEvents LayoutControlItem21 As bLayoutControlItem
     Friend WithEvents BButtonEditVyhladat As bButtonEdit
     Friend WithEvents BTextEditCisloPovodnejFA As bButtonEditEx
-    Friend WithEvents bSearchLookUpEditZakazka As ObneDor.SelneRix.Win.Fenrevel.bSearchLookUpEditLinqPripad
+    Friend WithEvents bSearchLookUpEditZakazka As ObneDor.EcoSun.Win.bSearchLookUpEditLinqPripad
     Friend WithEvents BSearchLookUpEditLinq1View As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents BCalcEditSumaDoklBez As bCalcEditBold
     Friend WithEvents BCalcEditSumaDoklDPH As bCalcEditBold

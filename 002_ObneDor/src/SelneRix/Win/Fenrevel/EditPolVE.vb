@@ -5,7 +5,7 @@ Imports ObneDor.Fw.Win
 Imports ObneDor.SelneRix.Win
 Imports ObneDor.SelneRix.Win.Fenrevel
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditPolVE
    Inherits EditPol
 

@@ -1,7 +1,7 @@
 Namespace SelneRix.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class EditPolVyrobnyPrikaz
-    Inherits ObneDor.SelneRix.Win.Fenrevel.EditPol
+    Inherits ObneDor.EcoSun.Win.Fenrevel.EditPol
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -656,7 +656,7 @@ Partial Class EditPolVyrobnyPrikaz
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents BSearchLookUpEditKarta As ObneDor.SelneRix.Win.Fenrevel.bSearchLookUpEditKarta
+    Friend WithEvents BSearchLookUpEditKarta As ObneDor.EcoSun.Win.Fenrevel.bSearchLookUpEditKarta
     Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents BLookUpEditXpcSklad As ObneDor.Fw.Win.bLookUpEditXpc
     Friend WithEvents BCalcEditNajdeneKusy As ObneDor.Fw.Win.bCalcEdit

@@ -18,7 +18,7 @@ Imports DevExpress.XtraLayout
 Imports ObneDor.SelneRix.Data
 
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditPredkontaciaOasis
     Inherits ObneDor.Fw.Win._frmEditDetail
 

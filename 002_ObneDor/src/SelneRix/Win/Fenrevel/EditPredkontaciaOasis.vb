@@ -11,7 +11,7 @@ Imports DevExpress.Pdf.Native
 Imports DevExpress.XtraLayout.Utils
 Imports DevExpress.XtraEditors.Container
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditPredkontaciaOasis
   Inherits ObneDor.Fw.Win._frmEditDetail
 

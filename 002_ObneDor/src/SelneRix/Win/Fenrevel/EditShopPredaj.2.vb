@@ -1,7 +1,7 @@
 Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 
     Partial Public Class EditShopPredaj
         Inherits bXtraFormSelneRix

@@ -15,12 +15,12 @@ Imports DevExpress.Data.Filtering
 Imports ObneDor.SelneRix.Win.Pu.EditDokladPolForm
 Imports System.Runtime.InteropServices
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 
    Partial Public Class EditShopPredaj
       Inherits bXtraFormSelneRix
 
-      Friend Uow As SelneRix.Data.UnitOfWorkSelneRix
+      Friend Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun
       Private EditDoklad As tDoklad
       Private Paragon As tParagon
       Private ReadOnly SpracovanieDoklad As eSpracovanieDoklad

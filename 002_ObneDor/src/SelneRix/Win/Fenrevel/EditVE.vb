@@ -15,7 +15,7 @@ Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.Xpo
 
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditVE
     Inherits EditDokladExterny
     Implements iFiscalSelneRixForm

@@ -32,7 +32,7 @@ Public Class EditVyrobnaOperacia
 
     End Sub
 
-    Private ReadOnly Property EditObjectOperacia As SelneRix.Data.tVyrobnaOperacia
+    Private ReadOnly Property EditObjectOperacia As ObneDor.EcoSun.Data.tVyrobnaOperacia
         Get
             Return CType(EditObject, SelneRix.Data.tVyrobnaOperacia)
         End Get

@@ -13,7 +13,7 @@ Public Class ExportToXmlPohoda
     Inherits ExportToXML
 
     Private tempUserDirectory As String
-    Private lPohodaVE As Data.tDokladVE
+    Private lPohodaVE As ObneDor.EcoSun.Data.tDokladVE
     Private poradoveCislo As Integer
     ''' <summary>
     ''' Count of exported invoices, reset at the start of each item loop. In the node-based path it
@@ -409,7 +409,7 @@ Public Class ExportToXmlPohoda
     ''' string when Kod is shorter than three characters and "" when it is Nothing, so such codes
     ''' reach the last branch.
     ''' </summary>
-    Public Sub invoiceDpDPHText(ByVal riadokDp As Data.tDokladFS, lXml As Fw.Win.XMLHelper)
+    Public Sub invoiceDpDPHText(ByVal riadokDp As ObneDor.EcoSun.Data.tDokladFS, lXml As Fw.Win.XMLHelper)
 
         lXml.StartPrefixElementText("inv", "inv:classificationVAT", String.Empty)
         If Microsoft.VisualBasic.Left(riadokDp.Typ.Kod, 3) = "215" Then
@@ -462,7 +462,7 @@ Public Class ExportToXmlPohoda
     ''' credit notes and B2 otherwise. VAT lines whose DphPlnenie is Nothing count as lines without
     ''' "N03".
     ''' </summary>
-    Public Sub invoiceKVText(ByVal riadokKV As Data.tDokladFS, lXml As Fw.Win.XMLHelper)
+    Public Sub invoiceKVText(ByVal riadokKV As ObneDor.EcoSun.Data.tDokladFS, lXml As Fw.Win.XMLHelper)
         lXml.StartPrefixElementText("inv", "inv:classificationKVDPH", String.Empty)
         If Microsoft.VisualBasic.Left(riadokKV.Typ.Kod, 3) = "215" Or Microsoft.VisualBasic.Left(riadokKV.Typ.Kod, 3) = "115" Then
             lXml.PrefixElementHodnotaText("inv", "typ:ids", String.Empty, "KN")
@@ -535,7 +535,7 @@ Public Class ExportToXmlPohoda
     ''' access throws. Writes typ:address, then typ:shipToAddress for documents that are not credit
     ''' notes.
     ''' </summary>
-    Public Sub invoicePartnerText(ByVal riadokPartner As Data.tDokladFS, lXml As Fw.Win.XMLHelper)
+    Public Sub invoicePartnerText(ByVal riadokPartner As ObneDor.EcoSun.Data.tDokladFS, lXml As Fw.Win.XMLHelper)
         lXml.StartPrefixElementText("inv", "inv:partnerIdentity", String.Empty)
 
         lXml.StartPrefixElementText("inv", "typ:address", String.Empty)
@@ -692,7 +692,7 @@ Public Class ExportToXmlPohoda
     ''' Issued invoices map FormaUhrady, and values not listed give draft. Received invoices are
     ''' always draft. Issued mode requires a tDokladVE.
     ''' </summary>
-    Public Sub invoicePaymentText(ByVal riadokPayment As Data.tDokladFS, lXml As Fw.Win.XMLHelper)
+    Public Sub invoicePaymentText(ByVal riadokPayment As ObneDor.EcoSun.Data.tDokladFS, lXml As Fw.Win.XMLHelper)
 
         lXml.StartPrefixElementText("inv", "inv:paymentType", String.Empty)
         If VePePohoda = "VE" Then
@@ -747,7 +747,7 @@ Public Class ExportToXmlPohoda
     ''' Items are written in PoradieRiadku order. Polozky must not be Nothing, because Cast throws
     ''' ArgumentNullException on it.
     ''' </summary>
-    Public Sub invoiceDetailText(ByVal riadokDetail As Data.tDokladFS, ByRef indexPolozky As Integer, lXml As Fw.Win.XMLHelper)
+    Public Sub invoiceDetailText(ByVal riadokDetail As ObneDor.EcoSun.Data.tDokladFS, ByRef indexPolozky As Integer, lXml As Fw.Win.XMLHelper)
         '***************************************** DETAIL
 
         Dim riadok As Integer                               'na riadok vetve
@@ -1127,7 +1127,7 @@ Public Class ExportToXmlPohoda
     ''' dd.MM.yyyy. Quantity is 0 and VAT is none, and all prices equal the advance Celkom. The
     ''' advance must be a tDokladFenrevelShop for the date cast.
     ''' </summary>
-    Public Sub invoiceWelnedor(ByVal lDokladOPF As Data.tDokladOPF, xml As Fw.Win.XMLHelper)
+    Public Sub invoiceWelnedor(ByVal lDokladOPF As ObneDor.EcoSun.Data.tDokladOPF, xml As Fw.Win.XMLHelper)
         lXml.StartPrefixElementText("inv", "inv:invoiceItem", String.Empty)
         lXml.PrefixElementHodnotaText("inv", "inv:text", String.Empty, "Odpočítaná záloha:" & lDokladOPF.CisloPF.ToString & " z " & CType(lDokladOPF, Data.tDokladFenrevelShop).Datum.ToString("dd.MM.yyyy"))
         lXml.PrefixElementHodnotaText("inv", "inv:quantity", String.Empty, "0")
@@ -1152,7 +1152,7 @@ Public Class ExportToXmlPohoda
     ''' fill the none, low and high bands from the document, e.g. ZakladZnizena 50 and DphZnizena 5
     ''' give priceLowSum 55. price3 is always 0.
     ''' </summary>
-    Public Sub invoiceSummaryText(ByVal riadokSummary As Data.tDokladFS, lXml As Fw.Win.XMLHelper)
+    Public Sub invoiceSummaryText(ByVal riadokSummary As ObneDor.EcoSun.Data.tDokladFS, lXml As Fw.Win.XMLHelper)
         lXml.PrefixElementHodnotaText("inv", "inv:roundingDocument", String.Empty, "none")
         lXml.PrefixElementHodnotaText("inv", "inv:roundingVAT", String.Empty, "none")
         lXml.StartPrefixElementText("inv", "inv:homeCurrency", String.Empty)
@@ -1328,7 +1328,7 @@ Public Class ExportToXmlPohoda
     ''' Received invoices take VS for both symVar and originalDocument, with no fallback to the
     ''' invoice number.
     ''' </summary>
-    Public Sub invoiceHeader(ByVal riadokHeader As Data.tDokladFS)
+    Public Sub invoiceHeader(ByVal riadokHeader As ObneDor.EcoSun.Data.tDokladFS)
         If riadokHeader.Typ.TypPohybu.Kod = 219 Then
             lXml.AddElementByParentIndex("_inv_invoiceHeader", "_inv_centre", pocetKodov)
             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_centre", "_inv_centre", pocetKodov, 0, "_typ_ids", "e-shop_" & If(riadokHeader.Typ.Stat Is Nothing, "sk", riadokHeader.Typ.Stat.Skratka2))
@@ -1417,7 +1417,7 @@ Public Class ExportToXmlPohoda
     ''' Unlike invoicePartnerText, this writes shipToAddress for credit notes too and never writes
     ''' VATPayerType.
     ''' </summary>
-    Public Sub invoicePartner(ByVal riadokPartner As Data.tDokladFS)
+    Public Sub invoicePartner(ByVal riadokPartner As ObneDor.EcoSun.Data.tDokladFS)
         lXml.AddElementByParentIndex("_inv_invoiceHeader", "_inv_partnerIdentity", pocetKodov)
         lXml.AddElementByParentIndex("_inv_partnerIdentity", "_typ_address", pocetKodov)
 
@@ -1517,7 +1517,7 @@ Public Class ExportToXmlPohoda
     ''' Here "115" gives PDdodEU for credit notes as well. The flag stops at the first "N03" line,
     ''' so only one typ:ids is set.
     ''' </summary>
-    Public Sub invoiceDpDPH(ByVal riadokDp As Data.tDokladFS)
+    Public Sub invoiceDpDPH(ByVal riadokDp As ObneDor.EcoSun.Data.tDokladFS)
         lXml.AddElementByParentIndex("_inv_invoiceHeader", "_inv_classificationVAT", pocetKodov)
         If Microsoft.VisualBasic.Left(riadokDp.Typ.Kod, 3) = "215" Then
             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_classificationVAT", "_inv_classificationVAT", pocetKodov, 0, "_typ_ids", "UDdodEU")
@@ -1554,7 +1554,7 @@ Public Class ExportToXmlPohoda
     ''' <summary>
     ''' Same classification rules as invoiceKVText, applied to nodes of the current invoice.
     ''' </summary>
-    Public Sub invoiceKV(ByVal riadokKV As Data.tDokladFS)
+    Public Sub invoiceKV(ByVal riadokKV As ObneDor.EcoSun.Data.tDokladFS)
         lXml.AddElementByParentIndex("_inv_invoiceHeader", "_inv_classificationKVDPH", pocetKodov)
         If Microsoft.VisualBasic.Left(riadokKV.Typ.Kod, 3) = "215" Or Microsoft.VisualBasic.Left(riadokKV.Typ.Kod, 3) = "115" Then
             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_classificationKVDPH", "_inv_classificationKVDPH", pocetKodov, 0, "_typ_ids", "KN")
@@ -1614,7 +1614,7 @@ Public Class ExportToXmlPohoda
     ''' <summary>
     ''' Same mapping as invoicePaymentText, except that Postova_poukazka becomes "postal".
     ''' </summary>
-    Public Sub invoicePayment(ByVal riadokPayment As Data.tDokladFS)
+    Public Sub invoicePayment(ByVal riadokPayment As ObneDor.EcoSun.Data.tDokladFS)
         If VePePohoda = "VE" Then
             lXml.AddElementByParentIndex("_inv_invoiceHeader", "_inv_paymentType", pocetKodov)
             Select Case CType(riadokPayment, Data.tDokladVE).FormaUhrady
@@ -1646,7 +1646,7 @@ Public Class ExportToXmlPohoda
     ''' <summary>
     ''' Expects the inv:invoiceSummary node that PohodaXmlRiadky adds right before the call.
     ''' </summary>
-    Public Sub invoiceSummary(ByVal riadokSummary As Data.tDokladFS)
+    Public Sub invoiceSummary(ByVal riadokSummary As ObneDor.EcoSun.Data.tDokladFS)
         lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceSummary", "_inv_invoiceSummary", pocetKodov, 0, "_inv_roundingDocument", "none")
         lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceSummary", "_inv_invoiceSummary", pocetKodov, 0, "_inv_roundingVAT", "none")
         lXml.AddElementByParentIndex("_inv_invoiceSummary", "_inv_homeCurrency", pocetKodov)
@@ -1699,7 +1699,7 @@ Public Class ExportToXmlPohoda
     ''' invoices of the batch. riadok restarts at 0 for each invoice. Both are passed to every
     ''' SetElementValueByParentPath call below, so each item must advance both exactly once.
     ''' </summary>
-    Public Sub invoiceDetail(ByVal riadokDetail As Data.tDokladFS, ByRef indexPolozky As Integer)
+    Public Sub invoiceDetail(ByVal riadokDetail As ObneDor.EcoSun.Data.tDokladFS, ByRef indexPolozky As Integer)
         Dim riadok As Integer = 0
 
         For Each polozka In riadokDetail.Polozky.Cast(Of Data.tPolFS).OrderBy(Function(x) x.PoradieRiadku)

@@ -23,7 +23,7 @@ Imports ObneDor.SelneRix.Data.Fenrevel
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
     Partial Public Class FormFenrevelAnalytika
         Inherits bXtraForm
 

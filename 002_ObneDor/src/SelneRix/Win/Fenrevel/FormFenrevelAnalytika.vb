@@ -4,7 +4,7 @@ Imports DevExpress.XtraCharts
 Imports ObneDor.SelneRix.Data.Fenrevel
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class FormFenrevelAnalytika
     Inherits bXtraForm
 

@@ -36,7 +36,7 @@ Public Class FormSpotrebnaDan
         End If
     End Sub
 
-    Private Sub BindComponents(ByVal pPolozkaPrepoctu As ObneDor.SelneRix.Data.tPolFS)
+    Private Sub BindComponents(ByVal pPolozkaPrepoctu As ObneDor.EcoSun.Data.tPolFS)
 
         With Me.EditSpotrebnaDan
             .Value = polozkaPrepoctu.SkladKarta.Katalog.SpotrebnaDan
@@ -72,7 +72,7 @@ Public Class FormSpotrebnaDan
     Private Sub ButtonResetSucinitel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonResetSucinitel.Click
     End Sub
 
-    Private Sub ZapamatajPovodneHotnoty(ByVal pPolozkaPrepoctu As ObneDor.SelneRix.Data.tPolFS)
+    Private Sub ZapamatajPovodneHotnoty(ByVal pPolozkaPrepoctu As ObneDor.EcoSun.Data.tPolFS)
         povodneHodnoty = VratNaplnenySlovnik(pPolozkaPrepoctu)
     End Sub
 
@@ -116,7 +116,7 @@ Public Class FormSpotrebnaDan
         Fw.Win.Info.Vystraha(pPorusenePravidla)
     End Sub
 
-    Private Function VratNaplnenySlovnik(ByVal pPolozkaPrepoctu As ObneDor.SelneRix.Data.tPolFS) As Dictionary(Of String, Decimal)
+    Private Function VratNaplnenySlovnik(ByVal pPolozkaPrepoctu As ObneDor.EcoSun.Data.tPolFS) As Dictionary(Of String, Decimal)
         Dim vstup As Dictionary(Of String, Decimal) = New Dictionary(Of String, Decimal)
         vstup.Add("ON2", CDec(pPolozkaPrepoctu.GetMemberValue("ON2")))
         Return vstup

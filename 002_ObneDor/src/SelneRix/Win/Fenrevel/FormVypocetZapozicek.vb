@@ -14,7 +14,7 @@ Imports ObneDor.SelneRix.Data.Enums
 Imports DevExpress.XtraDialogs
 Imports AplikaciaDataSelnerix = ObneDor.SelneRix.Data.AplikaciaDataSelneRix
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
     Partial Public Class FormVypocetZapozicek
         Inherits bXtraForm
 

@@ -4,7 +4,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 Imports ObneDor.SelneRix.Data
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class FormZmenaCien
     Inherits ObneDor.Fw.Win.bXtraForm
 

@@ -4,7 +4,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class FormZmenaCienAKopia
     Inherits ObneDor.Fw.Win.bXtraForm
 

@@ -213,7 +213,7 @@ Partial Class GridExpediciaSarze
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents RepositoryItemLookUpEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
     Friend WithEvents RepositoryItemSpinEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemSpinEdit
-    Friend WithEvents UPanelGridExpedicia As ObneDor.SelneRix.Win.Fenrevel.uPanelGridExpediciaSarze
+    Friend WithEvents UPanelGridExpedicia As ObneDor.EcoSun.Win.Fenrevel.uPanelGridExpediciaSarze
     Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents SimpleSeparator1 As DevExpress.XtraLayout.SimpleSeparator
     Friend WithEvents BXtraTabControl1 As ObneDor.Fw.Win.bXtraTabControl

@@ -605,7 +605,7 @@ Partial Class GridKontrolaVE
 
     End Sub
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
-    Friend WithEvents UPanelGridKontrolaVE As ObneDor.SelneRix.Win.Fenrevel.uPanelGridKontrolaVE
+    Friend WithEvents UPanelGridKontrolaVE As ObneDor.EcoSun.Win.Fenrevel.uPanelGridKontrolaVE
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BCalcEditMnozstvo As ObneDor.Fw.Win.bCalcEdit

@@ -13,11 +13,11 @@ Public Class GridKontrolaVE
     ''' Owned by this form. Every loaded line belongs to it, so a commit writes all scan counts at
     ''' once.
     ''' </summary>
-    Private dUow As Data.UnitOfWorkSelneRix
-    Private lDoklad As Data.tDokladVE
-    Public Polozka As Data.tPolFS
+    Private dUow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun
+    Private lDoklad As ObneDor.EcoSun.Data.tDokladVE
+    Public Polozka As ObneDor.EcoSun.Data.tPolFS
     Private oAplikaciaWin As AplikaciaWin
-    Private Data As DevExpress.Xpo.XPCollection(Of Data.tPolFS)
+    Private Data As DevExpress.Xpo.XPCollection(Of ObneDor.EcoSun.Data.tPolFS)
     Sub New()
 
         ' Toto volanie je vyžadované dizajnérom.
@@ -26,7 +26,7 @@ Public Class GridKontrolaVE
 
     End Sub
 
-    Sub New(ByVal lAplikaciaWin As AplikaciaWin, ByVal doklad As Data.tDokladVE)
+    Sub New(ByVal lAplikaciaWin As AplikaciaWin, ByVal doklad As ObneDor.EcoSun.Data.tDokladVE)
         MyBase.New(lAplikaciaWin)
         Me.lDoklad = doklad
         Me.oAplikaciaWin = lAplikaciaWin
@@ -108,7 +108,7 @@ Public Class GridKontrolaVE
     ''' Releases the document: ZaradDoSkladu, clears Kategoria4 and marks EmailExp1 to be sent. The
     ''' caller must commit.
     ''' </summary>
-    Private Shared Sub VyradDokladZoSkladu(ByRef ldoklad As Data.tDokladVE)
+    Private Shared Sub VyradDokladZoSkladu(ByRef ldoklad As ObneDor.EcoSun.Data.tDokladVE)
         ldoklad.ZaradDoSkladu()
         ldoklad.Kategoria4 = Nothing
         ldoklad.EmailExp1 = ObneDor.SelneRix.Data.eEmailExp1.Odoslat
@@ -340,7 +340,7 @@ Public Class GridKontrolaVE
     End Function
 
 
-    Private Shared Async Function CalririoKurierAsync(ldoklad As Data.tDokladVE, aDE As Data.AplikaciaDataSelnerix, uow As Data.UnitOfWorkSelneRix) As Task(Of Boolean)
+    Private Shared Async Function CalririoKurierAsync(ldoklad As ObneDor.EcoSun.Data.tDokladVE, aDE As ObneDor.EcoSun.Data.AplikaciaDataEcosun, uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun) As Task(Of Boolean)
         Dim Calririo As CalririoService = Nothing
         If aDE.SpolocneAppDataSelneRix.GLS Then 'ak je multiskladovost GLS aktivovana, tak ju vyuziva aj ChOK
             Dim count = ldoklad?.Polozky?.Count
@@ -374,7 +374,7 @@ Public Class GridKontrolaVE
         Return True
     End Function
 
-    Private Shared Async Function SDS(List As List(Of Data.tDokladVE), ADE As Data.AplikaciaDataSelnerix, dUow As Data.UnitOfWorkSelneRix) As Task(Of Boolean)
+    Private Shared Async Function SDS(List As List(Of ObneDor.EcoSun.Data.tDokladVE), ADE As ObneDor.EcoSun.Data.AplikaciaDataEcosun, dUow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun) As Task(Of Boolean)
         Dim sdsService = New SdsService(ADE)
         If sdsService.CanExecute Then
             ' On failure, or when the service cannot run, nothing is committed and False is
@@ -395,7 +395,7 @@ Public Class GridKontrolaVE
         Return False
     End Function
 
-    Private Shared Async Function Packeta(List As List(Of Data.tDokladVE), ADE As Data.AplikaciaDataSelnerix, dUow As Data.UnitOfWorkSelneRix) As Task(Of Boolean)
+    Private Shared Async Function Packeta(List As List(Of ObneDor.EcoSun.Data.tDokladVE), ADE As ObneDor.EcoSun.Data.AplikaciaDataEcosun, dUow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun) As Task(Of Boolean)
         Dim sds = New PacketaService(ADE)
         If sds.CanExecute Then
             ' The result of CreatePackages is ignored. Changes are committed and True is returned

@@ -5,10 +5,10 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Friend Class ImportExcelFenrevel
     Inherits ImportExcel
-    Private Sub XlsImportPoloziekNaDokladMain(ByVal openFileDialog As OpenFileDialog, ByVal lTypExcelImportu As ObneDor.SelneRix.Data.TypExcelImportu)
+    Private Sub XlsImportPoloziekNaDokladMain(ByVal openFileDialog As OpenFileDialog, ByVal lTypExcelImportu As ObneDor.EcoSun.Data.TypExcelImportu)
         If objekt Is Nothing Then Exit Sub
         Dim lItemObj As tDoklad = Nothing
         Dim lXmlSekcia As String = ""

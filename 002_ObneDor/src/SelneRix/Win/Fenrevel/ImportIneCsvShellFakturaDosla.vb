@@ -18,7 +18,7 @@ Public Class ImportIneCsvShellFakturaDosla
     Dim lObjektImportu As Fw.Data.XPObjectObneDor
     Dim ParZatazenkaP As String
     Dim ZatazenkyCisla As Long
-    Dim llDruhUctDokladu As SelneRix.Data.tDruhUctDokladu
+    Dim llDruhUctDokladu As ObneDor.EcoSun.Data.tDruhUctDokladu
     Dim ppTextNavrat As String = ""
     Public Sub New()
         InitializeComponent()
@@ -560,7 +560,7 @@ Public Class ImportIneCsvShellFakturaDosla
         Return lReturn
     End Function
 
-    Private Function VytvorHlavickuCSV(Uow As SelneRix.Data.UnitOfWorkSelneRix, pSuborMeno As String, pRiadok As String) As tDokladPE
+    Private Function VytvorHlavickuCSV(Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun, pSuborMeno As String, pRiadok As String) As tDokladPE
         Dim lReturn As tDokladPE = Nothing
 
         lReturn = Uow.FindObject(Of tDokladPE)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? ", "CisloExternejOBJ"), pRiadok.Split(";")(44)))
@@ -618,7 +618,7 @@ Public Class ImportIneCsvShellFakturaDosla
         Return lReturn
     End Function
 
-    Private Function VytvorHlavickuXLSX(Uow As SelneRix.Data.UnitOfWorkSelneRix, pSuborMeno As String, lList As Worksheet, iRiadok As Integer) As tDokladPE
+    Private Function VytvorHlavickuXLSX(Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun, pSuborMeno As String, lList As Worksheet, iRiadok As Integer) As tDokladPE
         Dim lReturn As tDokladPE = Nothing
 
         lReturn = Uow.FindObject(Of tDokladPE)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? ", "CisloExternejOBJ"), lList.GetCellValue(44, iRiadok).TextValue))
@@ -673,7 +673,7 @@ Public Class ImportIneCsvShellFakturaDosla
 
         Return lReturn
     End Function
-    Private Function VytvorHlavickuXLSX1(Uow As SelneRix.Data.UnitOfWorkSelneRix, pSuborMeno As String, lList As Worksheet, iRiadok As Integer) As tDokladPE
+    Private Function VytvorHlavickuXLSX1(Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun, pSuborMeno As String, lList As Worksheet, iRiadok As Integer) As tDokladPE
         Dim lReturn As tDokladPE = Nothing
 
         ' Only documents with ZauctFa False are reused here.
@@ -740,7 +740,7 @@ Public Class ImportIneCsvShellFakturaDosla
 
         Return lReturn
     End Function
-    Private Function VytvorPolozkuCSV(Uow As SelneRix.Data.UnitOfWorkSelneRix, pRiadok As String, OasisHlavicka As SelneRix.Data.tDokladPE, PHM_DPH As String, SumaFa As Decimal) As tPolFS
+    Private Function VytvorPolozkuCSV(Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun, pRiadok As String, OasisHlavicka As ObneDor.EcoSun.Data.tDokladPE, PHM_DPH As String, SumaFa As Decimal) As tPolFS
         Dim iCislo = "00"
         'vytvorenie polozky faktury
         Dim SkladKarta As tKarta = Nothing
@@ -831,7 +831,7 @@ Public Class ImportIneCsvShellFakturaDosla
 
         Return Pol
     End Function
-    Private Function VytvorPolozkuXLSX(Uow As SelneRix.Data.UnitOfWorkSelneRix, lLIst As Worksheet, OasisHlavicka As SelneRix.Data.tDokladPE, PHM_DPH As String, SumaFa As Decimal, iRiadok As Integer) As tPolFS
+    Private Function VytvorPolozkuXLSX(Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun, lLIst As Worksheet, OasisHlavicka As ObneDor.EcoSun.Data.tDokladPE, PHM_DPH As String, SumaFa As Decimal, iRiadok As Integer) As tPolFS
         Dim iCislo = "00"
         'vytvorenie polozky faktury
         Dim SkladKarta As tKarta = Nothing
@@ -925,7 +925,7 @@ Public Class ImportIneCsvShellFakturaDosla
 
         Return Pol
     End Function
-    Private Function VytvorPolozkuXLSX1(Uow As SelneRix.Data.UnitOfWorkSelneRix, lLIst As Worksheet, OasisHlavicka As SelneRix.Data.tDokladPE, PHM_DPH As String, SumaFa As Decimal, iRiadok As Integer) As tPolFS
+    Private Function VytvorPolozkuXLSX1(Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun, lLIst As Worksheet, OasisHlavicka As ObneDor.EcoSun.Data.tDokladPE, PHM_DPH As String, SumaFa As Decimal, iRiadok As Integer) As tPolFS
         Dim iCislo = "00"
         'vytvorenie polozky faktury
         Dim SkladKarta As tKarta = Nothing
@@ -1090,7 +1090,7 @@ Public Class ImportIneCsvShellFakturaDosla
     ''' catalog is found by Cislo, or created with iCislo as its number, name and catalog number,
     ''' the base VAT rate and unit strMJ; the unit is created if missing.
     ''' </summary>
-    Private Function ZalozKartu(pRiadok As String, Uow As SelneRix.Data.UnitOfWorkSelneRix, iCislo As String, contiSklad As SelneRix.Data.tSklad, strMJ As String) As SelneRix.Data.tKarta
+    Private Function ZalozKartu(pRiadok As String, Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun, iCislo As String, contiSklad As ObneDor.EcoSun.Data.tSklad, strMJ As String) As ObneDor.EcoSun.Data.tKarta
         Dim GUID As New Guid
         Dim dbUow As New SelneRix.Data.UnitOfWorkSelneRix(Uow.AplikaciaData)
         Try

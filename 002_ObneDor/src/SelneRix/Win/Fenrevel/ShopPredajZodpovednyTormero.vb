@@ -5,7 +5,7 @@ Imports DevExpress.Xpo
 Namespace SelneRix.Win.Fenrevel
 Public Class ShopPredajZodpovednyTormero : Inherits bXtraForm
 
-    Private Paragon As Data.tParagon
+    Private Paragon As ObneDor.EcoSun.Data.tParagon
     Private Odpocet As Integer
 
     Public Sub New()
@@ -17,7 +17,7 @@ Public Class ShopPredajZodpovednyTormero : Inherits bXtraForm
 
     End Sub
 
-    Public Sub New(ByVal pAplikaciaWin As AplikaciaWin, ByVal pParagon As Data.tParagon, ByVal pParentForm As Form)
+    Public Sub New(ByVal pAplikaciaWin As AplikaciaWin, ByVal pParagon As ObneDor.EcoSun.Data.tParagon, ByVal pParentForm As Form)
         MyBase.New(pAplikaciaWin)
         InitializeComponent()
         Me.Paragon = pParagon

@@ -1,7 +1,7 @@
 Imports DevExpress.XtraEditors
 Imports DevExpress.Xpo
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class TlacakFifoWelbenex : Inherits TlacakSelneRix
 
     Public Overrides Sub PoShowGroup()

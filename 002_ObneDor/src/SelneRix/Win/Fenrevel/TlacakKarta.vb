@@ -2,7 +2,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.SelneRix.Win
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class TlacakKarta
     Inherits TlacakSelneRix
 

@@ -20,7 +20,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 Imports XPT.XPPropertyExpression
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class TlacakMzdovyListok
     Inherits TlacakSelneRix
 

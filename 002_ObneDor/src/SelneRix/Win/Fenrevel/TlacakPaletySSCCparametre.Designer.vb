@@ -1,7 +1,7 @@
 Namespace SelneRix.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class TlacakPaletySSCCparametre
-    Inherits ObneDor.SelneRix.Win.Fenrevel.TlacakBase
+    Inherits ObneDor.EcoSun.Win.TlacakBase
 
     'Component overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()>

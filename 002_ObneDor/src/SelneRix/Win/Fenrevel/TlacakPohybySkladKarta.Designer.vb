@@ -1,7 +1,7 @@
 Namespace SelneRix.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class TlacakPohybySkladKarta
-    Inherits ObneDor.SelneRix.Win.TlacakSelneRix
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     'UserControl overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -16,14 +16,14 @@ Public Class TlacakProvizie
     Public VlastnyEditObject As New NastavenieTlaceInvPrehladu
 
     Public Class NastavenieTlaceInvPrehladu
-        Property OrgJed As SelneRix.Data.tOrganizacnaJednotka
+        Property OrgJed As ObneDor.EcoSun.Data.tOrganizacnaJednotka
     End Class
 
     Private DatumOd As Date
     Private DatumDo As Date
     Private DatumUhrOd As Date
     Private DatumUhrDo As Date
-    Private OrgJed As SelneRix.Data.tOrganizacnaJednotka
+    Private OrgJed As ObneDor.EcoSun.Data.tOrganizacnaJednotka
 
     Public Sub New()
 

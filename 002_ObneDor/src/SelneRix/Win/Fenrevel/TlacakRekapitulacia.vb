@@ -14,9 +14,9 @@ Imports System.IO.Compression
 Imports ObneDor.SelneRix.Data.Pu
 Imports DevExpress.Xpo
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class TlacakRekapitulacia
-    Inherits ObneDor.SelneRix.Win.TlacakSelneRix
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     Private queryPolozky As IQueryable(Of tPolFS)
 

@@ -5,7 +5,7 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
     Partial Public Class TlacakStatistika
         Inherits TlacakSelneRix
 

@@ -4,9 +4,9 @@ Imports ObneDor.SelneRix.Data.Fenrevel
 Imports ObneDor.SelneRix.Win.Pu
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class TlacakStatistika
-    Inherits ObneDor.SelneRix.Win.TlacakSelneRix
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     Dim lUow As UnitOfWorkSelneRix
     Friend WithEvents BCheckedComboBoxSklady As Fw.Win.bCheckedComboBoxEdit

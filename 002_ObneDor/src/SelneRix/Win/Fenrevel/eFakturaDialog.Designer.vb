@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Class eFakturaDialog
     Inherits ObneDor.Fw.Win.bXtraForm
 

@@ -134,7 +134,7 @@ Partial Class BjSkenovanieMsgBoxOznam
     End Sub
     Friend WithEvents BLayoutControlMain As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents Root As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents ucLKKOK As ObneDor.SelneRix.Win.Fenrevel.ucBarControlLowLevelKeyboard
+    Friend WithEvents ucLKKOK As ObneDor.EcoSun.Win.ucBarControlLowLevelKeyboard
     Friend WithEvents BLayoutControlItemLLKKoniec As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem

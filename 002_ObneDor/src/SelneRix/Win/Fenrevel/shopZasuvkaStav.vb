@@ -3,7 +3,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.SelneRix.Data.FiscalSelneRix
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Win
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class ShopZasuvkaStav
     Inherits bXtraFormSelneRix
     Private ReadOnly Uow As UnitOfWorkSelneRix

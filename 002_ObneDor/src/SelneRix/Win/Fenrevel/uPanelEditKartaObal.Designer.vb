@@ -1,7 +1,7 @@
 Namespace SelneRix.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class uPanelEditKartaObal
-    Inherits ObneDor.SelneRix.Win.Fenrevel.uPanelEditKartaBase
+    Inherits ObneDor.EcoSun.Win.Fenrevel.uPanelEditKartaBase
 
     'UserControl overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()>

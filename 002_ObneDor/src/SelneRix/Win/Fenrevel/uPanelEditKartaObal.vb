@@ -12,7 +12,7 @@ Public Class uPanelEditKartaObal
     ''' Casts the catalog's edit object to tKartaObal, so this panel only works when the edited
     ''' object is a tKartaObal. CType throws otherwise.
     ''' </summary>
-    Private ReadOnly Property ObjectKarta() As SelneRix.Data.tKartaObal
+    Private ReadOnly Property ObjectKarta() As ObneDor.EcoSun.Data.tKartaObal
         Get
             Return CType(FormKatalog.EditObject, SelneRix.Data.tKartaObal)
         End Get

@@ -2,7 +2,7 @@ Imports DevExpress.Utils
 Imports DevExpress.XtraEditors
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Class uPanelEditKartaSkladova
     Inherits uPanelEditKartaBase
 

@@ -16,7 +16,7 @@ Imports DevExpress.XtraGrid.Views.Base
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraGrid.Columns
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 
 Partial Public Class uPanelGridKarta
     Inherits ObneDor.Fw.Win.uPanelGrid

@@ -14,7 +14,7 @@ Imports DevExpress.Utils.Menu
 Imports DevExpress.XtraGrid.Menu
 Imports ObneDor.SelneRix.Data
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 
     Partial Public Class uPanelGridKarta
         Inherits uPanelGrid

@@ -9,12 +9,12 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.SelneRix.Win
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridKarta
     Inherits ObneDor.Fw.Win.uPanelGrid
 
     Friend WithEvents BarEditItemCenaPopEdit As DevExpress.XtraBars.BarEditItem
-    Friend WithEvents VyberTypuCeny1 As ObneDor.SelneRix.Win.Fenrevel.VyberTypuCeny
+    Friend WithEvents VyberTypuCeny1 As ObneDor.EcoSun.Win.Fenrevel.VyberTypuCeny
     Friend WithEvents BarButtonItemNovaKartaZKatalogu As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarEditItemSklad As DevExpress.XtraBars.BarEditItem
 

@@ -11,7 +11,7 @@ Namespace SelneRix.Win.Fenrevel
         ''' <value></value>
         ''' <returns></returns>
         ''' <remarks></remarks>
-        Public ReadOnly Property EditDoklad() As ObneDor.SelneRix.Data.tDokladVE
+        Public ReadOnly Property EditDoklad() As ObneDor.EcoSun.Data.tDokladVE
             Get
                 Dim pResult As ObneDor.SelneRix.Data.tDokladVE
 
@@ -61,7 +61,7 @@ Namespace SelneRix.Win.Fenrevel
         ''' </summary>
         ''' <returns></returns>
         ''' <remarks></remarks>
-        Private Function VratZoznamDokladovDoDavky() As List(Of ObneDor.SelneRix.Data.tDokladVE)
+        Private Function VratZoznamDokladovDoDavky() As List(Of ObneDor.EcoSun.Data.tDokladVE)
             Dim pResult As New List(Of ObneDor.SelneRix.Data.tDokladVE)
 
             ' The cast needs this panel to be hosted on a GridObvofenVyskladnovanie form. The

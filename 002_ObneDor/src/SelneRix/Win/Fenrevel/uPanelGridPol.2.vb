@@ -11,7 +11,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Win
 Imports DevExpress.XtraEditors
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridPol
   Inherits ObneDor.Fw.Win.uPanelGrid
 

@@ -15,7 +15,7 @@ Imports DevExpress.Utils.Menu
 Imports DevExpress.XtraBars
 Imports System.Linq
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridPol
     Inherits ObneDor.Fw.Win.uPanelGrid
 

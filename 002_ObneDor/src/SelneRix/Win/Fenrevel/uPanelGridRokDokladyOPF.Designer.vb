@@ -1,7 +1,7 @@
 Namespace SelneRix.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class uPanelGridRokDokladyOPF
-    Inherits ObneDor.SelneRix.Win.Fenrevel.uPanelGridRok
+    Inherits ObneDor.EcoSun.Win.uPanelGridRok
 
     'UserControl overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -2,7 +2,7 @@ Imports ObneDor.SelneRix.Data.Fenrevel
 Imports ObneDor.SelneRix.Win.Fenrevel
 Imports ObneDor.SelneRix.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridShopPredaj
     Inherits uPanelGridShopFiscal
 

@@ -33,7 +33,7 @@ Imports DevExpress.Data.Win.Native
 Imports DevExpress.XtraRichEdit.Model
 Imports DevExpress.Office.Crypto
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridVe
   Inherits uPanelGrid
 

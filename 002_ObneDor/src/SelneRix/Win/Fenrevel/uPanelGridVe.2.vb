@@ -18,7 +18,7 @@ Imports Microsoft.Win32
 Imports DevExpress.XtraReports.UI
 
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridVe
     Inherits uPanelGrid
     Implements iFiscalSelneRixForm

@@ -2,10 +2,10 @@ Imports ObneDor.SelneRix.Data.Fenrevel.ODFA
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridVe
     Inherits ObneDor.Fw.Win.uPanelGrid
-    Implements ObneDor.SelneRix.Data.iFiscalSelneRixForm
+    Implements ObneDor.EcoSun.Data.iFiscalEcoSunForm
 #Region "Priprava odosielania Invoice EDI MP 1-7"
 
     ''' <summary>
@@ -14,7 +14,7 @@ Partial Public Class uPanelGridVe
     ''' a field shifts every later field. The modifikacia value selects the per-chain variant of the
     ''' layout.
     ''' </summary>
-    Private Function VratTXT_HDR(Faktura As SelneRix.Data.tDokladVE, modifikacia As Integer) As String
+    Private Function VratTXT_HDR(Faktura As ObneDor.EcoSun.Data.tDokladVE, modifikacia As Integer) As String
         ' DirectCast throws InvalidCastException if the application data is not
         ' AplikaciaDataSelnerix. The same holds for every cast of Faktura below, so the invoice
         ' must be a tDokladFS, a tDokladPEVE, a tDokladFenrevelShop and a tDoklad.

@@ -10,11 +10,11 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Win
 Imports ObneDor.SelneRix.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 
     Partial Public Class uPanelGridVe
         Inherits ObneDor.Fw.Win.uPanelGrid
-        Implements ObneDor.SelneRix.Data.iFiscalSelneRixForm
+        Implements ObneDor.EcoSun.Data.iFiscalEcoSunForm
 
         Private Sub BarButtonItem123sumar_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem123sumar.ItemClick
             Dim oZoznam As Fw.Data.XPCollectionSun

@@ -26,7 +26,7 @@ Imports TaxisDrvAPI
 Imports DevExpress.XtraRichEdit.API.Native
 Imports DevExpress.Pdf
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridVe
     Inherits ObneDor.Fw.Win.uPanelGrid
 

@@ -15,7 +15,7 @@ Imports ObneDor.SelneRix.Data.Odberatel
 Imports DevExpress.XtraEditors
 Imports ObneDor.Fw.Win.FWComponents
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridVe
     Inherits uPanelGrid
 

@@ -2,17 +2,17 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraLayout
 Imports ObneDor.SelneRix.Data
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelPredajneCeny
     Inherits ObneDor.Fw.Win.bXtraUserControl
 
     Public JeSkladNeviazany As Boolean
     Private lSomKatalog As Boolean
-    Public NastaveniaOasis As ObneDor.SelneRix.Data.tNastaveniaOasisGlobal
+    Public NastaveniaOasis As ObneDor.EcoSun.Data.tNastaveniaOasisGlobal
     Private ofrmEditDetail As ObneDor.Fw.Win._frmEditDetail
     Private oEditObjectKatalog As IOasisCeny
 
-    Private Sub DajHistoriuCeny(ByVal eCenoveHladiny As ObneDor.SelneRix.Data.eCenoveHladiny)
+    Private Sub DajHistoriuCeny(ByVal eCenoveHladiny As ObneDor.EcoSun.Data.eCenoveHladiny)
         Dim lParVyberu As New GridHistoriaCeny.ParamVyberuCeny
         ' A warehouse card is cast to tKarta to reach its catalogue; any other object must be a
         ' tKatalog or the cast throws.

@@ -779,13 +779,13 @@ Partial Class uPanelSkladRekapitulacia
     Friend WithEvents BLookUpEditMesiac As ObneDor.Fw.Win.bLookUpEdit
     Friend WithEvents LayoutControlItemMesiac As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents GridReadOnlyDataStav As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataStav As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
     Friend WithEvents LayoutControlItemStav As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents GridReadOnlyDataPrijem As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataPrijem As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents GridReadOnlyDataVydaj As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataVydaj As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
     Friend WithEvents EmptySpaceItem6 As ObneDor.Fw.Win.bEmptySpaceItem
     Friend WithEvents EmptySpaceItem7 As ObneDor.Fw.Win.bEmptySpaceItem
     Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
@@ -793,15 +793,15 @@ Partial Class uPanelSkladRekapitulacia
     Friend WithEvents EmptySpaceItem9 As ObneDor.Fw.Win.bEmptySpaceItem
     Friend WithEvents EmptySpaceItem10 As ObneDor.Fw.Win.bEmptySpaceItem
     Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents GridReadOnlyDataCelkomVydaj As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
-    Friend WithEvents GridReadOnlyDataCelkom As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataCelkomVydaj As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataCelkom As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
     Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem8 As ObneDor.Fw.Win.bEmptySpaceItem
     Friend WithEvents EmptySpaceItem11 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents GridReadOnlyDataMarza As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
-    Friend WithEvents GridReadOnlyDataTrzby As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
-    Friend WithEvents GridReadOnlyDataVydajPC As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataMarza As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataTrzby As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataVydajPC As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
     Friend WithEvents BLabelControl3 As ObneDor.Fw.Win.bLabelControl
     Friend WithEvents BLabelControl2 As ObneDor.Fw.Win.bLabelControl
     Friend WithEvents BLabelControl1 As ObneDor.Fw.Win.bLabelControl
