@@ -59,6 +59,8 @@ Public Enum eTypStav
     ' m012: another version's names of a plain row (012 TlacakObjektPu: reports and group rows alike, as Nic here)
     Normalny = Nic
     Ziadny = Nic
+    ' g002: 002's name of a plain print row (TlacakObjektFenrevel)
+    Standardny = Nic
 End Enum
 
 ''' <summary>

@@ -21,8 +21,8 @@ Partial Class BjPrehladStroj
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.BLayoutControlMain = New ObneDor.Fw.Win.bLayoutControl()
-        Me.ucBjScanGridPracoviskoP = New ObneDor.EcoSun.Win.Fenrevel.ucBjScanGrid()
-        Me.ucBjScanGridPracoviskoL = New ObneDor.EcoSun.Win.Fenrevel.ucBjScanGrid()
+        Me.ucBjScanGridPracoviskoP = New ObneDor.EcoSun.Win.ucBjScanGrid()
+        Me.ucBjScanGridPracoviskoL = New ObneDor.EcoSun.Win.ucBjScanGrid()
         Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.BLayoutControlItemPracoviskoL = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.EmptySpaceItem1 = New DevExpress.XtraLayout.EmptySpaceItem()

@@ -21,7 +21,7 @@ Partial Class BjPrehladStrojKrabice
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.BLayoutControlMain = New ObneDor.Fw.Win.bLayoutControl()
-        Me.ucBjScanGridPracoviskoL = New ObneDor.EcoSun.Win.Fenrevel.ucBjScanGrid()
+        Me.ucBjScanGridPracoviskoL = New ObneDor.EcoSun.Win.ucBjScanGrid()
         Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.BLayoutControlItemPracoviskoL = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControlMain, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -21,8 +21,8 @@ Partial Class BjSkenovanieMsgBoxOtazka
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.BLayoutControlMain = New ObneDor.Fw.Win.bLayoutControl()
-        Me.ucLKKAno = New ObneDor.EcoSun.Win.Fenrevel.ucBarControlLowLevelKeyboard()
-        Me.ucLKKNie = New ObneDor.EcoSun.Win.Fenrevel.ucBarControlLowLevelKeyboard()
+        Me.ucLKKAno = New ObneDor.EcoSun.Win.ucBarControlLowLevelKeyboard()
+        Me.ucLKKNie = New ObneDor.EcoSun.Win.ucBarControlLowLevelKeyboard()
         Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.BLayoutControlItemLLKKoniec = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.EmptySpaceItem1 = New DevExpress.XtraLayout.EmptySpaceItem()

@@ -42,7 +42,7 @@ Partial Class EditCennik
         Me.BImgComBoxEditTypCennika = New ObneDor.Fw.Win.bImageComboBoxEdit()
         Me.BImgComBoxEditPlatnost = New ObneDor.Fw.Win.bImageComboBoxEdit()
         Me.UPanelGridPolozky = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridCennikPolozky()
-        Me.UPanelGridPartneri = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridPartneri()
+        Me.UPanelGridPartneri = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridPartneri()
         Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()
         Me.LayoutControlGroup3 = New ObneDor.Fw.Win.bLayoutControlGroup()

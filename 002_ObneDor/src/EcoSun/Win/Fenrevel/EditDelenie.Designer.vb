@@ -28,7 +28,7 @@ Partial Class EditDelenie
         Me.BCalcEditPlanRozdelHmotnost = New ObneDor.Fw.Win.bCalcEdit()
         Me.BImageComboBoxEditStav = New ObneDor.Fw.Win.bImageComboBoxEdit()
         Me.BTextEditCisloRH = New ObneDor.Fw.Win.bTextEdit()
-        Me.UPanelGridVysledky = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridDeleniePol()
+        Me.UPanelGridVysledky = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridDeleniePol()
         Me.BDateEditDatum = New ObneDor.Fw.Win.bDateEdit()
         Me.BSearchLookUpEditKarta = New ObneDor.Fw.Win.bSearchLookUpEditLinq()
         Me.BTextEditPoznamka = New ObneDor.Fw.Win.bTextEdit()

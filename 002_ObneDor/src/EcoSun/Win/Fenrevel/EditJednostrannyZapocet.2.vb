@@ -9,10 +9,6 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditJednostrannyZapocet
     Inherits _frmEditDetail
 
-    Private WithEvents RepositoryZapocetFA As New RepositoryItemTextEdit
-    Private WithEvents RepositoryZapocetDO As New RepositoryItemTextEdit
-    Private WithEvents RepositoryCheckFA As New RepositoryItemCheckEdit
-    Private WithEvents RepositoryCheckDO As New RepositoryItemCheckEdit
 
     Public Sub New(lEDP As EditDetailParametre)
         MyBase.New(lEDP)

@@ -47,15 +47,10 @@ Partial Public Class EditPol
     Private navrhnutePercentoZapozicky As Decimal
 
     'Hladacie tlacidla
-    Protected Hladanie1 As System.Enum
     ''' <summary>
     ''' Fields typed as System.Enum hold a boxed value of any enum type and stay Nothing until
     ''' assigned. Code that reads them has to cast back to the concrete enum and allow for Nothing.
     ''' </summary>
-    Protected Hladanie2 As System.Enum
-    Protected Hladanie3 As System.Enum
-    Protected Hladanie4 As System.Enum
-    Protected Hladanie5 As System.Enum
     Protected HladanieNastavenieOdkaz As Integer
     Protected HladanieLayout As String
     Protected Agenda As String

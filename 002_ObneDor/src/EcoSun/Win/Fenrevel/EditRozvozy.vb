@@ -172,7 +172,7 @@ Public Class EditRozvozy
         End If
 
 
-        UPanelMapaBing1.TypOkna = GetType(ObneDor.EcoSun.Win.Fenrevel.PanelMapaBingZastavkaEcoSun)
+        UPanelMapaBing1.TypOkna = GetType(ObneDor.EcoSun.Win.PanelMapaBingZastavkaEcoSun)
 
         NaplnPolia()
 

@@ -9,9 +9,7 @@ Partial Public Class EditShopPredaj
     Private Const constPelmevexAktualnyNakupZlavaSuma As Decimal = 1000D
     Private Const constPelmevexNarodeninyPerc As Decimal = 5D
 
-    Private Property ZoznamPrvkovPoPoradi As List(Of Control)
 
-    Private ReadOnly Property Fiscal As Data.FiscalEcoSun
 
 
 #Region "Zaloha"

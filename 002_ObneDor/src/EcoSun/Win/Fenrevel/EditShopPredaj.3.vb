@@ -21,7 +21,6 @@ Partial Public Class EditShopPredaj
     ''' <summary>
     ''' Items are added with a quantity of 1 unless something else sets this value.
     ''' </summary>
-    Private _PocetKusovNasledujucejPolozky As Decimal = 1D
 
 
 

@@ -31,7 +31,6 @@ Partial Public Class EditShopPredaj
     Private components As System.ComponentModel.IContainer
 
 #Region "Konštanty a deklarácie"
-    Friend Uow As UnitOfWorkEcoSun
     Private EditParagonOid As Guid
     Private EditDoklad As tDoklad
     Private Paragon As tParagon

@@ -9,10 +9,6 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditVzajomnyZapocet
     Inherits ObneDor.Fw.Win._frmEditDetail
 
-    Private Enum eAkoDopocitat
-        FD
-        FV
-    End Enum
 
 #Region "Private Sub"
 

@@ -29,7 +29,7 @@ Public Class EditZlavaObratova1
 
 
         ' Grid edits the Polozky collection of EditObject; rows open in EditZlavaObratovPol.
-        UPanelGridChild1.InitAsChildEdit(EditObject, "Polozky", GetType(ObneDor.EcoSun.Win.Fenrevel.EditZlavaObratovPol), AplikaciaWin, True, Nothing, True)
+        UPanelGridChild1.InitAsChildEdit(EditObject, "Polozky", GetType(ObneDor.SelneRix.Win.Fenrevel.EditZlavaObratovPol), AplikaciaWin, True, Nothing, True)
         Me.BindImageComboBoxEditEnum(BImageComboBoxEditPORZC, GetType(enumZCeny), "ZlavuRataZCeny", False)
 
     End Sub

@@ -57,9 +57,6 @@ Partial Public Class FormRozrabkaZalletec
         VyberEditSarza()
     End Sub
 
-    Private Property EditKarta As tKartaSkladova
-    Private Property EditSarza As tKartaStavSarza
-    Private Property VahaCelkom As Decimal
 
     Private Sub VyberEditSarza()
         Dim lGridFormPar As New GridFormParametre
@@ -103,7 +100,6 @@ Partial Public Class FormRozrabkaZalletec
         Return True
     End Function
 
-    Private ReadOnly Property TypDokladu As tDokladTyp
 
     Private Sub TlacStitok()
         Dim lTlaciaren As String = VratProfilPoleString("Tlaciaren")

@@ -24,7 +24,7 @@ Partial Class FormZapozicky
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FormZapozicky))
         Me.BLayoutControlMain = New ObneDor.Fw.Win.bLayoutControl()
         Me.BSimpleButtonVynulovat = New ObneDor.Fw.Win.bSimpleButton()
-        Me.UPanelGridZoznam = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridZakazkaStavZapoziciek()
+        Me.UPanelGridZoznam = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridZakazkaStavZapoziciek()
         Me.BCheckedComboBoxEditSklad = New ObneDor.Fw.Win.bTextEdit()
         Me.BCheckedComboBoxEditZakazka = New ObneDor.Fw.Win.bTextEdit()
         Me.BSimpleButtonZrusit = New ObneDor.Fw.Win.bSimpleButton()

@@ -92,7 +92,6 @@ Partial Public Class FormZmenaCien
     ''' Shared fields hold one value for every instance of this form, and the value stays after a
     ''' form is closed, so a second open dialog sees what the first one set.
     ''' </summary>
-    Private Shared NastaveniaOasis As tNastaveniaOasisGlobal
     Private Shared cennik As tCennik
     Private uPanel As uPanelGrid
 

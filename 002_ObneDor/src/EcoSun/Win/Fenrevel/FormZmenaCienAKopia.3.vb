@@ -12,7 +12,6 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class FormZmenaCienAKopia
     Inherits bXtraForm
 
-    Private ReadOnly Property ADE As AplikaciaDataEcosun
 
     ''' <summary>
     ''' Without a VAT rate change the price list character alone decides. With one, ZachovatCeny

@@ -26,7 +26,7 @@ Partial Class GridBjPlanVyroby
         Me.RepositoryItemSpinEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemSpinEdit()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.UPanelGridVysledok = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridbjVysledkyVyroby()
-        Me.UPanelGridPlan = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridbjPlanVyrobyPanel()
+        Me.UPanelGridPlan = New ObneDor.EcoSun.Win.uPanelGridbjPlanVyrobyPanel()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.BLayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.SimpleSeparator1 = New DevExpress.XtraLayout.SimpleSeparator()

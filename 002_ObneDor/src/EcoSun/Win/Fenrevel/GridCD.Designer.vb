@@ -31,7 +31,7 @@ Partial Class GridCD
         Me.BXtraTabPoznamka = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabPrilohy = New ObneDor.Fw.Win.bXtraTabPage()
         Me.BXtraTabTexty = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.UPanelGridVE = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridCD()
+        Me.UPanelGridVE = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridCD()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.SplitterItem1 = New ObneDor.Fw.Win.bSplitterItem()

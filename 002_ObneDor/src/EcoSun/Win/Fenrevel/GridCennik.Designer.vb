@@ -33,7 +33,7 @@ Partial Class GridCennik
         Me.LayoutControlGroupPartneri = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.SplitterItem1 = New DevExpress.XtraLayout.SplitterItem()
         Me.UPanelGridPolozky = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridCennikPolozky()
-        Me.UPanelGridPartneri = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridPartneri()
+        Me.UPanelGridPartneri = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridPartneri()
         Me.UPanelGridCennik = New ObneDor.EcoSun.Win.Fenrevel.uPanelCennik()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItem3 = New ObneDor.Fw.Win.bLayoutControlItem()

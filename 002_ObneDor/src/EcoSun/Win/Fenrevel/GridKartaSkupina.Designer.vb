@@ -25,7 +25,7 @@ Partial Class GridKartaSkupina
         Dim PanelGridPomObjekt1 As OdkladaciObjektKariet = New OdkladaciObjektKariet()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.PanelPreObrazkyTovSkupiny = New ObneDor.Fw.Win.PanelPreObrazky()
-        Me.UPanelGridTovarSkup = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridTovarSkupina()
+        Me.UPanelGridTovarSkup = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridTovarSkupina()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()

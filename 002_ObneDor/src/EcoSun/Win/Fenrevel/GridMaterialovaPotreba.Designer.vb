@@ -24,7 +24,7 @@ Partial Class GridMaterialovaPotreba
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.BXtraTabControl1 = New ObneDor.Fw.Win.bXtraTabControl()
         Me.tabVP = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.UPanelGridVP = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridMaterialovaPotreba()
+        Me.UPanelGridVP = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridMaterialovaPotreba()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.SplitterItem1 = New DevExpress.XtraLayout.SplitterItem()

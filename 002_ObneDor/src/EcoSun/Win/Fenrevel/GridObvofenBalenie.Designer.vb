@@ -26,7 +26,7 @@ Partial Class GridObvofenBalenie
         Me.BLayoutControlMain = New ObneDor.Fw.Win.bLayoutControl()
         Me.BarCodeControlVE = New DevExpress.XtraEditors.BarCodeControl()
         Me.uPanelGridPolozky = New ObneDor.Fw.Win.uPanelGrid()
-        Me.UPanelGridVE = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridObvofenBalenie()
+        Me.UPanelGridVE = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridObvofenBalenie()
         Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.SplitterItemPolozky = New ObneDor.Fw.Win.bSplitterItem()

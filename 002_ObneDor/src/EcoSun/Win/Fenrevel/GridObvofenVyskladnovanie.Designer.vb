@@ -28,7 +28,7 @@ Partial Class GridObvofenVyskladnovanie
         Me.BLayoutControlMain = New ObneDor.Fw.Win.bLayoutControl()
         Me.BarCodeControlVE = New DevExpress.XtraEditors.BarCodeControl()
         Me.uPanelGridPolozky = New ObneDor.Fw.Win.uPanelGrid()
-        Me.UPanelGridVE = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridObvofenVyskladnovanie()
+        Me.UPanelGridVE = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridObvofenVyskladnovanie()
         Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()

@@ -25,7 +25,7 @@ Partial Class GridPrehladFifofWelbenex
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridPrehladZakaziek = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridPrehladSumareFifoWelbenex()
+        Me.UPanelGridPrehladZakaziek = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridPrehladSumareFifoWelbenex()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()

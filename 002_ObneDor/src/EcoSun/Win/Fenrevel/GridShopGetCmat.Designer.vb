@@ -24,7 +24,7 @@ Partial Class GridShopGetCmat
   Private Sub InitializeComponent()
     Me.components = New System.ComponentModel.Container()
     Me.BLayoutControl1 = New bLayoutControl()
-    Me.uPanelGridShopGetCmat = New EcoSun.Win.Fenrevel.uPanelGridShopGetCmat()
+    Me.uPanelGridShopGetCmat = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridShopGetCmat()
     Me.LayoutControlGroup1 = New bLayoutControlGroup()
     Me.LayoutControlItem1 = New bLayoutControlItem()
     CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -22,7 +22,7 @@ Partial Class GridUkolovyListok
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridProduktivita1 = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridUkolovyListok()
+        Me.UPanelGridProduktivita1 = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridUkolovyListok()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()

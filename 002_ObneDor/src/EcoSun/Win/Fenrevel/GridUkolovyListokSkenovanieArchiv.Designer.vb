@@ -22,7 +22,7 @@ Partial Class GridUkolovyListokSkenovanieArchiv
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridUkolListSkenArchiv = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridUkolovyListokSkenovanieArchiv()
+        Me.UPanelGridUkolListSkenArchiv = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridUkolovyListokSkenovanieArchiv()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()

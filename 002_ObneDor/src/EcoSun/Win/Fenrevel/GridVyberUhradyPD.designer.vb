@@ -24,7 +24,7 @@ Partial Class GridVyberUhradyPD
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridVyberUhradyPD))
         Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.oUPanelGridSaldoPol = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridSaldoPolPDF()
+        Me.oUPanelGridSaldoPol = New ObneDor.EcoSun.Win.uPanelGridSaldoPolPDF()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.SplitterItem1 = New ObneDor.Fw.Win.bSplitterItem()

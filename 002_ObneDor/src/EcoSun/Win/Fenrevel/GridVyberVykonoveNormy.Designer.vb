@@ -23,7 +23,7 @@ Partial Class GridVyberVykonoveNormy
         Me.components = New System.ComponentModel.Container()
         Me.BLayoutControlMain = New ObneDor.Fw.Win.bLayoutControl()
         Me.LayoutControlGroupMain = New ObneDor.Fw.Win.bLayoutControlGroup()
-        Me.PanelGridVN = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridVykonovaNorma()
+        Me.PanelGridVN = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridVykonovaNorma()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControlMain, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BLayoutControlMain.SuspendLayout()

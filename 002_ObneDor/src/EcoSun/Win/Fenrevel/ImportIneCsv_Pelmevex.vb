@@ -184,12 +184,6 @@ Partial Public Class ImportIneCsv_Pelmevex
     Private Const index_VEv2_popis2 As Integer = 23
     Private Const index_VEv2_porc As Integer = 24
 
-    ''' <summary>
-    ''' These are two separate properties. Nothing in this class keeps the Guid and the object in
-    ''' step, so reading one says nothing about the other.
-    ''' </summary>
-    Property ParamSkladOid As Guid
-    Property ParamSklad As tSklad
 
 End Class
 End Namespace

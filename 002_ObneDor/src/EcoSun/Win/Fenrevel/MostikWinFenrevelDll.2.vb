@@ -273,7 +273,7 @@ Namespace EcoSun.Win.Fenrevel
                 ' With a Nove24 licence the price lists appear even when the module flag is off. A
                 ' Mini licence hides them in every case.
                 If (lNastaveniaGlobal.FenrevelModulyIndCenn Or Licencie.Nove24) And Not Licencie.Mini Then
-                    bMDIMain.Okna.Add("BarOASISCenniky", New bMDIMain.Okno(GetType(Grid.GridCennik), "Cenníky, akcie, letáky", My.Resources.cennik, "FENREVEL", "Sklady a karty", "BarOASISCenniky", Nothing))
+                    bMDIMain.Okna.Add("BarOASISCenniky", New bMDIMain.Okno(GetType(ObneDor.EcoSun.Win.Fenrevel.GridCennik), "Cenníky, akcie, letáky", My.Resources.cennik, "FENREVEL", "Sklady a karty", "BarOASISCenniky", Nothing))
                     bMDIMain.Okna.Add("BarOASISZakaznickyCennik", New bMDIMain.Okno(GetType(GridZakaznickyCennik), "Zákaznícky cenník", My.Resources.cennik, "FENREVEL", "Sklady a karty", "BarOASISZakaznickyCennik", Nothing))
                 End If
                 If lNastaveniaGlobal.FenrevelModulyZalohovaneJednorazoveObaly Then
@@ -336,7 +336,7 @@ Namespace EcoSun.Win.Fenrevel
                 ' Only the grid type depends on the layout setting; the Organizácie key and its
                 ' permission are the same for both.
                 If lNastaveniaGlobal.NovyVzhladOrganizacieZoznam Then
-                    typFirma = GetType(Grid.GridOrganizaciaN)
+                    typFirma = GetType(ObneDor.EcoSun.Win.GridOrganizaciaN)
                 Else
                     typFirma = GetType(GridOrganizacia)
                 End If
@@ -391,7 +391,7 @@ Namespace EcoSun.Win.Fenrevel
                     If frmMDIEcoSunMain.UzivatelPristupS("OasisCisParameterSkupina", apldat, False) And Not Licencie.Mini Then bMDIMain.Okna.Add("BarOASISSkupinaParamer", New bMDIMain.Okno(GetType(GridParameterSkupina), "Skupiny parametrov", ObrazkyMDI.showoutlineformpivottable_16x16, "FENREVEL", "Číselníky", "BarOASISSkupinaParamer", New FormParam(apldat.ROT.Aplikacia, eFormAkcia.FORMULAR)))
                 End If
 
-                bMDIMain.Okna.Add("BarButtonItemSkladovePozicie", New bMDIMain.Okno(GetType(Grid.GridSkladovaPozicia), "Skladové pozície", ObrazkyMDI.sklad, "FENREVEL", "Číselníky", "BarButtonItemSkladovePozicie", Nothing))
+                bMDIMain.Okna.Add("BarButtonItemSkladovePozicie", New bMDIMain.Okno(GetType(ObneDor.EcoSun.Win.GridSkladovaPozicia), "Skladové pozície", ObrazkyMDI.sklad, "FENREVEL", "Číselníky", "BarButtonItemSkladovePozicie", Nothing))
 
                 bMDIMain.Okna.Add("BarButtonItemDoprava", New bMDIMain.Okno(GetType(GridDoprava), "Číselník dopravy", My.Resources.delivery_new, "FENREVEL", "Číselníky", "BarButtonItemDoprava", Nothing))
                 If lNastaveniaGlobal.FenrevelModulyWebObchod Then

@@ -49,7 +49,7 @@ Namespace EcoSun.Win.Fenrevel
             ' A forced SunShopKlasik type uses the shop print object, except when the panel is a
             ' uPanelGridKarta. All other cases use the Fenrevel print object with four entries removed.
             If VynutenyTypAplikacie = Fw.Base.eAplikaciaTyp.SunShopKlasik And (TypeOf lodkazPanelu Is uPanelGridKarta) = False Then
-                ltlacakObjekt = New ObneDor.EcoSun.Data.TlacakObjektShop(ltlacakParametreEcoSun, kohoRozbalit, If(lparamPreTlacak Is Nothing, Nothing, lparamPreTlacak.AkuVlastnuZostavu), lAplikaciaWin)
+                ltlacakObjekt = New ObneDor.EcoSun.Win.Fenrevel.TlacakObjektShop(ltlacakParametreEcoSun, kohoRozbalit, If(lparamPreTlacak Is Nothing, Nothing, lparamPreTlacak.AkuVlastnuZostavu), lAplikaciaWin)
             Else
                 ltlacakObjekt = New TlacakObjektFenrevel(ltlacakParametreEcoSun, kohoRozbalit, If(lparamPreTlacak Is Nothing, Nothing, lparamPreTlacak.AkuVlastnuZostavu), lAplikaciaWin)
                 ' These entries are removed from ZoznamVsetky before the form is built, so the Fenrevel
@@ -211,23 +211,23 @@ Namespace EcoSun.Win.Fenrevel
         End Sub
 
         Private Sub ImportZExceluOasis(lAplikaciaWin As Fw.Win.AplikaciaWin, lMostikParams As Fw.Win.MostikParams)
-            Dim lImporttExcel As ObneDor.EcoSun.Data.Fenrevel.ImportExcelFenrevel
+            Dim lImporttExcel As ObneDor.EcoSun.Win.Fenrevel.ImportExcelFenrevel
             If lMostikParams IsNot Nothing AndAlso lMostikParams.VolaciObjekt IsNot Nothing Then
                 ' VolaciObjekt selects the import: 10 opens the spreadsheet grid import, 1 imports
                 ' the invoice description sheet, 2 imports the order sheet. Any other value does
                 ' nothing.
                 Select Case lMostikParams.VolaciObjekt
                     Case 10
-                        Dim formGridImportXLS As New GridImportXLSNovy(lAplikaciaWin, CType(New ImportXLSObjectOASIS(lAplikaciaWin), ObneDor.EcoSun.Data.ImportXLSObject))
+                        Dim formGridImportXLS As New GridImportXLSNovy(lAplikaciaWin, CType(New ImportXLSObjectOASIS(lAplikaciaWin), ObneDor.EcoSun.Win.ImportXLSObject))
                         formGridImportXLS.ShowDialog()
                         formGridImportXLS.Dispose()
                     Case 1
                         ' import fa/dl z excelu
-                        lImporttExcel = New ObneDor.EcoSun.Data.Fenrevel.ImportExcelFenrevel(lAplikaciaWin.AplikaciaData)
+                        lImporttExcel = New ObneDor.EcoSun.Win.Fenrevel.ImportExcelFenrevel(lAplikaciaWin.AplikaciaData)
                         lImporttExcel.ImportXLS(ObneDor.EcoSun.Data.TypExcelImportu.POPIS_FAKTUR_SHOP)
                     Case 2
                         ' ZAKAZKA
-                        lImporttExcel = New ObneDor.EcoSun.Data.Fenrevel.ImportExcelFenrevel(lAplikaciaWin.AplikaciaData)
+                        lImporttExcel = New ObneDor.EcoSun.Win.Fenrevel.ImportExcelFenrevel(lAplikaciaWin.AplikaciaData)
                         lImporttExcel.ImportXLS(ObneDor.EcoSun.Data.TypExcelImportu.ZAKAZKA)
                 End Select
             End If
@@ -249,7 +249,7 @@ Namespace EcoSun.Win.Fenrevel
                     .ParentObject = lMostikParams.ParentObject,
                     .DajLenPrezeranie = (lMostikParams.editmode = Fw.Win.EditMod.Zobraz)
                 }
-            Dim sgpp As Pu.GridZlavaTovarovoOdberatel = New Pu.GridZlavaTovarovoOdberatel(lAplikaciaWin, fgpokl)
+            Dim sgpp As ObneDor.EcoSun.Win.Fenrevel.GridZlavaTovarovoOdberatel = New ObneDor.EcoSun.Win.Fenrevel.GridZlavaTovarovoOdberatel(lAplikaciaWin, fgpokl)
             sgpp.NastavReadOnlyPrvky(lMostikParams.editmode)
             sgpp.ShowDialog()
             sgpp.Dispose()

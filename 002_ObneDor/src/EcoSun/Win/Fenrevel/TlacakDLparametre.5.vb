@@ -21,11 +21,6 @@ Imports ObneDor.EcoSun.Data.Fenrevel
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class TlacakDLparametre : Inherits TlacakBaseFenrevel : Implements iTlacDokladu
 
-    ''' <summary>
-    ''' objednane zoradené dodané
-    ''' </summary>
-    ''' <param name="pAko"></param>
-    Private Delegate Sub DelObjednaneDodane(pAko As Boolean)
 
     ''' <summary>
     ''' ODOSLAT Dokument Na Podpis

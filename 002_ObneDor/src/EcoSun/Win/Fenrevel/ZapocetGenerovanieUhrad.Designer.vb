@@ -38,7 +38,7 @@ Partial Class ZapocetGenerovanieUhrad
         Me.LayoutControlItemDruh = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItemUcet = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItemDatum = New ObneDor.Fw.Win.bLayoutControlItem()
-        Me.ButtonEditKurz = New ObneDor.EcoSun.Win.Fenrevel.bButtonEditKurz()
+        Me.ButtonEditKurz = New ObneDor.EcoSun.Win.bButtonEditKurz()
         Me.BLayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControlMain, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BLayoutControlMain.SuspendLayout()

@@ -12,9 +12,6 @@ Partial Public Class eFakturaDialog
     Inherits ObneDor.Fw.Win.bXtraForm
 
 #Region "Vstupné parametre a premenné"
-    Private ADE As AplikaciaDataEcosun
-    Private ZoznamSuborovPreImport As List(Of (Priecinok As String, Subor As String))
-    Private ZoznamSuborovPreExport As List(Of String)
 #End Region
 
 

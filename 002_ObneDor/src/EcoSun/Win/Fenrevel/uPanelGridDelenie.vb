@@ -219,7 +219,7 @@ Public Class uPanelGridDelenie
     End Sub
 
     Public Overrides Sub HromadnaZmena()
-        Dim HZForm As New ObneDor.EcoSun.Win.Fenrevel.HromadnaZmenaData(Me)
+        Dim HZForm As New ObneDor.EcoSun.Win.HromadnaZmenaData(Me)
         ' A form shown with ShowDialog is not disposed when it closes, so it is disposed here.
         HZForm.ShowDialog()
         HZForm.Dispose()

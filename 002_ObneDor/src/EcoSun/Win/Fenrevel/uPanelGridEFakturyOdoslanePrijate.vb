@@ -181,10 +181,10 @@ Public Class uPanelGridEFakturyOdoslanePrijate
             Dim frmDoklady As Form
             ' Only these four tpoh values have an edit form. Any other value throws.
             Select Case tpoh
-                Case eTpoh.VZdp : frmDoklady = New Fenrevel.EditVE(detailParam)
-                Case eTpoh.PIp : frmDoklady = New Fenrevel.EditPE(detailParam)
-                Case eTpoh.PDFV : frmDoklady = New Fenrevel.EditPDFV(detailParam)
-                Case eTpoh.PDFD : frmDoklady = New Fenrevel.EditPDFD(detailParam)
+                Case eTpoh.VZdp : frmDoklady = New ObneDor.EcoSun.Win.Fenrevel.EditVE(detailParam)
+                Case eTpoh.PIp : frmDoklady = New ObneDor.EcoSun.Win.Fenrevel.EditPE(detailParam)
+                Case eTpoh.PDFV : frmDoklady = New ObneDor.EcoSun.Win.Fenrevel.EditPDFV(detailParam)
+                Case eTpoh.PDFD : frmDoklady = New ObneDor.EcoSun.Win.Fenrevel.EditPDFD(detailParam)
                 Case Else : Throw New Exception("Nerozpoznaný typ dokladu")
             End Select
 

@@ -20,11 +20,6 @@ Partial Public Class uPanelGridKarta
     Partial Private Class PrehladavaniePanelGridu_RiadeniePLU
         Inherits PrehladavaniePanelGridu
 
-        Public Enum eManipulacia
-            Generovat
-            Nulovat
-            ZistitPocet
-        End Enum
 
         Private Sub GenerujPLU(lKarta As tKartaSkladova)
             If _useTovCislo Then

@@ -49,12 +49,7 @@ Partial Public Class uPanelGridKarta
    ''' second grid of stock cards.
    ''' </summary>
    Private ChildUPanelGridKarta As uPanelGridKarta
-   ''' <summary>
-   ''' Auto-implemented, so it is False until set. Assigning it triggers no other code.
-   ''' </summary>
-   Public Property KontrolovatChybneSumare As Boolean
 
-   Public Property ExportImport As Boolean
 
    ''' <summary>
    ''' Kept as a string, not a Guid, so comparing it with a Guid needs a conversion. Guid.ToString()

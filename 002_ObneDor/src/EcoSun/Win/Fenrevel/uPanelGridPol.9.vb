@@ -11,7 +11,6 @@ Partial Public Class uPanelGridPol
     Inherits ObneDor.Fw.Win.uPanelGrid
 
     Public Delegate Sub RefresujEventHandler()
-    Public Delegate Sub SelectovanieEventHandler(maOznaceneKolko As Integer)
 
     Private Sub BarButtonItemNakupnaPrirazka_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemNakupnaPrirazka.ItemClick
         Dim oForm As New NakupnaPrirazka(oAplikaciaWin)

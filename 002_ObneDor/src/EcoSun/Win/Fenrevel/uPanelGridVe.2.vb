@@ -10,7 +10,6 @@ Namespace EcoSun.Win.Fenrevel
         Private RobimStornoDokladu As Boolean = False
         Private RobimStornoDokladuMinRok As Boolean = False
 
-        Public Overrides Property ExportImport As Boolean = False
 
         Public Sub New()
             InitializeComponent()

@@ -24,7 +24,7 @@ Partial Class BjPultMajstra
         Dim GridViewMoveHistory1 As ObneDor.Fw.Win.GridViewMoveHistory = New ObneDor.Fw.Win.GridViewMoveHistory
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(BjPultMajstra))
         Me.BLayoutControlMain = New ObneDor.Fw.Win.bLayoutControl
-        Me.UPanelGridbjVysledkyPlanu = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridbjVysledkyVyroby
+        Me.UPanelGridbjVysledkyPlanu = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridbjVysledkyVyroby
         Me.BSimpleButtonVyroba = New ObneDor.Fw.Win.bSimpleButton
         Me.BSimpleButtonUlozit = New ObneDor.Fw.Win.bSimpleButton
         Me.BGridControlData = New ObneDor.Fw.Win.bGridControl

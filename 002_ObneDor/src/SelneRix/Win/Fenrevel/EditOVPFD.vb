@@ -10,39 +10,6 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditOVPFD
     Inherits EditDokladExterny
 
-    Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
-    Friend WithEvents BTextEditCisloFA As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BTextEditCisloDL As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BCheckEditDL As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditFA As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BXtraTabPolozky As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents BXtraTabSumar As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents BXtraTabDPH As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents BXtraTabPoznamka As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents BXtraTabPrilohy As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents BXtraTabDalsie As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents BXtraTabTexty As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents BXtraTabPageUhrady As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents BXtraTabDokladyFS As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents LayoutControlGroupObjv As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutControlItem20 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutControlItemSplatnost As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutControlItem27 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutControlItemCisloPF As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutControlItemCisloOBJ As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BXtraTabPageUlohy As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents LayoutControlItem16 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BCalcEditPercentoSkonta As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BLayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCalcEditSkonto As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BLayoutControlItem12 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItem11 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCalcEditZaloha As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditZalohaPercento As ObneDor.Fw.Win.bCalcEdit
 
     ''' <summary>
     ''' Items are only hidden under the Mini licence. Otherwise their designer visibility is left as

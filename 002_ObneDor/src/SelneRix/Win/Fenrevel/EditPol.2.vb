@@ -25,15 +25,9 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditPol
     Inherits _frmEditDetail
 
-    Public CriteriaCustom As CriteriaOperator
 
-    Private ModulSkladovePozicie As Boolean
 
-    Public VybranySklad As tSklad
 
-    Friend WithEvents BarButtonPrepocetNafty As DevExpress.XtraBars.BarButtonItem
-    Protected WithEvents pbCalcEditVyska As bCalcEdit
-    Protected WithEvents pbCheckEditKomin As bCheckEdit
 
     ''' <summary>
     ''' Adds Vydaj per invoice number and then per net price, changing the passed dictionary in

@@ -13,26 +13,8 @@ Partial Public Class EditPol
     Inherits _frmEditDetail
 
 
-    Protected Hladanie1 As [Enum]
-    Protected Hladanie2 As [Enum]
-    Protected Hladanie3 As [Enum]
-    Protected Hladanie4 As [Enum]
-    Protected Hladanie5 As [Enum]
-    Protected HladanieLayout As String
 
-    Protected Agenda As String
-    Public CriteriaPreDoklad As DevExpress.Data.Filtering.CriteriaOperator
 
-    Protected WithEvents pbSearchLookUpEditKarta As bSearchLookUpEditKarta
-    Protected WithEvents pbCalcEditKusy As bCalcEdit
-    Protected WithEvents pbCalcEditCena As bCalcEditPC
-    Protected WithEvents pbCalcEditCenaZah As bCalcEditPC
-    Protected WithEvents pbCalcEditCenaDPH As bCalcEditPC
-    Protected WithEvents pbCalcEditCenaDPHZah As bCalcEditPC
-    Protected WithEvents pbLookUpEditMJ As bLookUpEdit
-    Protected WithEvents pBLayoutTuezemskeSamo As DevExpress.XtraLayout.LayoutControlItem
-    Protected WithEvents pbButtonEditVyhladat As bButtonEdit
-    Protected WithEvents pBCheckEditTuzemskeSamo As bCheckEdit
 
     ''' <summary>
     ''' Returns the card focused in the reused GridKarta dialog. Multi-selected cards that have an

@@ -9,7 +9,6 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditPolVE
    Inherits EditPol
 
-   Friend WithEvents BCalcEditCena As bCalcEditPC
 
    Private Sub btnZadatCenuBezSpotrebnejDane_ItemClick_1(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnZadatCenuBezSpotrebnejDane.ItemClick
       ' With no line being edited the click does nothing; with no catalogue item only the warning

@@ -22,24 +22,7 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditPredkontaciaOasis
     Inherits ObneDor.Fw.Win._frmEditDetail
 
-    Private POmocnyUow As UnitOfWorkSelneRix
-    Private lcolltypPoh As XPCollectionSun
 
-    Friend WithEvents BTextEditNazov As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BTextEditKod As ObneDor.Fw.Win.bTextEdit
-    Friend WithEvents BLookUpEditTypKarty As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BLookUpEditUcetFaPolMD As Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditHSFaPolMD As Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditUcetFaPolDL As Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditHSFaPolDL As Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditHSSklDL As Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditHSSklMD As Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditUcetSklDL As Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditUcetSklMD As Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditXpcUcet_k2 As Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditXpcUcet_k1 As Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditXpcDruhK As Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditTypDokladu As Fw.Win.bLookUpEditXpc
 
 
     Private Sub InitProperties()

@@ -15,33 +15,6 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditPredkontaciaOasis
   Inherits ObneDor.Fw.Win._frmEditDetail
 
-  Friend WithEvents SimpleSeparator1 As DevExpress.XtraLayout.SimpleSeparator
-  Friend WithEvents LayoutControlItem8 As ObneDor.Fw.Win.bLayoutControlItem
-  Friend WithEvents LayoutControlItem7 As ObneDor.Fw.Win.bLayoutControlItem
-  Friend WithEvents LayoutControlItemHSFaPolDL As ObneDor.Fw.Win.bLayoutControlItem
-  Friend WithEvents LayoutControlItemFaPolDL As ObneDor.Fw.Win.bLayoutControlItem
-  Friend WithEvents LayoutControlItemHSFaPolMD As ObneDor.Fw.Win.bLayoutControlItem
-  Friend WithEvents LayoutControlItemFaPolMD As ObneDor.Fw.Win.bLayoutControlItem
-  Friend WithEvents EmptySpaceItem7 As ObneDor.Fw.Win.bEmptySpaceItem
-  Friend WithEvents BTextEditTypPoh As ObneDor.Fw.Win.bTextEdit
-  Friend WithEvents BLabelControlFaDL As ObneDor.Fw.Win.bLabelControl
-  Friend WithEvents BLabelControlFaMD As ObneDor.Fw.Win.bLabelControl
-  Friend WithEvents LayoutControlItemDoklDL As ObneDor.Fw.Win.bLayoutControlItem
-  Friend WithEvents LayoutControlItemDoklMD As ObneDor.Fw.Win.bLayoutControlItem
-  Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
-  Friend WithEvents EmptySpaceItem4 As ObneDor.Fw.Win.bEmptySpaceItem
-  Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
-  Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
-  Friend WithEvents EmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
-  Friend WithEvents EmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
-  Friend WithEvents LayoutControlItem23 As ObneDor.Fw.Win.bLayoutControlItem
-  Friend WithEvents LayoutControlItem13 As ObneDor.Fw.Win.bLayoutControlItem
-  Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
-  Friend WithEvents SimpleLabelItem1 As DevExpress.XtraLayout.SimpleLabelItem
-  Friend WithEvents SimpleLabelItem2 As DevExpress.XtraLayout.SimpleLabelItem
-  Friend WithEvents SimpleLabelItem3 As DevExpress.XtraLayout.SimpleLabelItem
-  Friend WithEvents EmptySpaceItem6 As ObneDor.Fw.Win.bEmptySpaceItem
-  Friend WithEvents EmptySpaceItem8 As DevExpress.XtraLayout.EmptySpaceItem
 
   Public Sub New()
     InitializeComponent()
@@ -54,9 +27,6 @@ Partial Public Class EditPredkontaciaOasis
     ' Runs after InitializeComponent, so the designer controls already exist.
     InitProperties()
   End Sub
-  Private ZoznamCollUctov As Dictionary(Of eEditTypCollUctov, XPCollectionSun) = New Dictionary(Of eEditTypCollUctov, XPCollectionSun)
-  Private ZoznamCollHS As Dictionary(Of eEditTypCollHS, XPCollectionSun) = New Dictionary(Of eEditTypCollHS, XPCollectionSun)
-  Private ZoznamCollMain As Dictionary(Of eTypCollection, XPCollectionSun) = New Dictionary(Of eTypCollection, XPCollectionSun)
   Public Function DajParentKolekciu(lTypColl As eTypCollection) As XPCollectionSun
     Dim pparentColl As XPCollectionSun = Nothing
     pparentColl = DajMainKolekciu(lTypColl)

@@ -22,7 +22,7 @@ Partial Class EditPredkontaciaPolozka
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(EditPredkontaciaPolozka))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelPredkontacie1 = New ObneDor.SelneRix.Win.Fenrevel.uPanelPredkontacie()
+        Me.UPanelPredkontacie1 = New ObneDor.EcoSun.Win.Fenrevel.uPanelPredkontacie()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.SimpleSeparator7 = New DevExpress.XtraLayout.SimpleSeparator()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()

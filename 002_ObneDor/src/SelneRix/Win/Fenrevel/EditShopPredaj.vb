@@ -20,11 +20,6 @@ Namespace EcoSun.Win.Fenrevel
    Partial Public Class EditShopPredaj
       Inherits bXtraFormSelneRix
 
-      Friend Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun
-      Private EditDoklad As tDoklad
-      Private Paragon As tParagon
-      Private ReadOnly SpracovanieDoklad As eSpracovanieDoklad
-      Private PelmevexTerazJeUvodnaZlava As Boolean
 
       Private Sub ZakaznickaKartaVyhodnotitOkamzitaObratovaPlusKumulovanaObratova()
 

@@ -20,28 +20,7 @@ Partial Public Class EditVE
     Inherits EditDokladExterny
     Implements iFiscalSelneRixForm
 
-    Friend WithEvents BLayoutControl1 As bLayoutControl
-    Friend WithEvents BDateEditDatumV As bDateEdit
-    Friend WithEvents BDateEditDatUctPln As bDateEdit
-    Friend WithEvents BDateEditDatDanPln As bDateEdit
-    Friend WithEvents BCheckEditDL As bCheckEdit
-    Friend WithEvents BSearchLookUpEditOrganizacia As bSearchLookUpEditLinq
-    Friend WithEvents BGridLookUpEditXnoAdresaDorucenia As bLookUpEditXno
-    Friend WithEvents BGridLookUpEditFaktAdresa As bLookUpEditXno
-    Friend WithEvents BDateEditDatumSplatnosti As bDateEdit
-    Friend WithEvents BSimpleButtonObjednavky As bSimpleButton
-    Friend WithEvents LayoutControlItem27 As bLayoutControlItem
-    Friend WithEvents LayoutControlGroupOdberatel As bLayoutControlGroup
-    Friend WithEvents LayoutDatumVystavenia As bLayoutControlItem
-    Friend WithEvents LayoutDanovePlnenia As bLayoutControlItem
-    Friend WithEvents LayoutVlBankovyUcet As bLayoutControlItem
-    Friend WithEvents LayoutSplatnost As bLayoutControlItem
-    Friend WithEvents LayoutControlItemFormaUhrady As bLayoutControlItem
-    Friend WithEvents LayoutUcetFA As bLayoutControlItem
-    Friend WithEvents SimpleLabelSumaPoSplatnosti As DevExpress.XtraLayout.SimpleLabelItem
-    Friend WithEvents LayoutControlItemNepocitatPenale As bLayoutControlItem
 
-    Private formLoaded As Boolean
 
 
     Private Sub EditVE_AfterSave() Handles Me.AfterSave
@@ -345,7 +324,6 @@ Partial Public Class EditVE
         NastavPoliaPreDLaFA(Not CType(sender, bCheckEdit).Checked)
     End Sub
 
-    Dim DLold As Boolean
     Private Sub BCheckEditDL_CheckedChanged(sender As Object, e As EventArgs) Handles BCheckEditDL.CheckedChanged
         ' When lSomFA is set, the DL box does not change the fields, but DLold is still updated
         ' below.

@@ -34,7 +34,7 @@ Public Class EditVyrobnaOperacia
 
     Private ReadOnly Property EditObjectOperacia As ObneDor.EcoSun.Data.tVyrobnaOperacia
         Get
-            Return CType(EditObject, SelneRix.Data.tVyrobnaOperacia)
+            Return CType(EditObject, ObneDor.EcoSun.Data.tVyrobnaOperacia)
         End Get
     End Property
     Private Sub InitControls()
@@ -65,10 +65,10 @@ Public Class EditVyrobnaOperacia
             Me.BindXpoCheckEdit(Me.BCheckEditNahravatCisloPanelu, "NahravatCisloPanelu")
             Me.BindXpoTextEdit(Me.BCalcEditPocetPanelov, "PytatCisloPaneluMaxXKrat")
 
-            Dim xpcOpeprac As New DevExpress.Xpo.XPCollection(Me.EditUnitOfWork, GetType(SelneRix.Data.tVyrobnaOperacia), False)
+            Dim xpcOpeprac As New DevExpress.Xpo.XPCollection(Me.EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tVyrobnaOperacia), False)
             ' Fills the collection by hand, ordered by Kod, so the prerequisite list appears in
             ' code order.
-            xpcOpeprac.AddRange((From x In New DevExpress.Xpo.XPQuery(Of SelneRix.Data.tVyrobnaOperacia)(Me.EditUnitOfWork) Order By x.Kod).ToList())
+            xpcOpeprac.AddRange((From x In New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tVyrobnaOperacia)(Me.EditUnitOfWork) Order By x.Kod).ToList())
 
             Me.BindCheckedComboBox(Me.BCheckedComboBoxEditPodmienkaOperaciePred, xpcOpeprac, "KodNazov", "Oid", "PodmienkaOperaciePred")
 

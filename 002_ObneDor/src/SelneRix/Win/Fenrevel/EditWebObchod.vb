@@ -10,62 +10,6 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditWebObchod
     Inherits ObneDor.Fw.Win._frmEditDetail
 
-    Friend WithEvents BLayoutControlMain As ObneDor.Fw.Win.bLayoutControl
-    Friend WithEvents BButtonEditKartyExpAdresar As ObneDor.Fw.Win.bButtonEdit
-    Friend WithEvents BTabbedGroupObchody As ObneDor.Fw.Win.bTabbedGroup
-    Friend WithEvents BLayoutControlGroupKartyExp As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents BLayoutControlGroupObjednavkyImp As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents BImageComboBoxEditTyp As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BImageComboBoxEditKartyExpCena As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BLayoutControlItemCena As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItemCennik As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents SimpleLabelItemCeny As DevExpress.XtraLayout.SimpleLabelItem
-    Friend WithEvents BImageComboBoxEditDruh As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BLayoutControlItemTyp1 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BLayoutControlItemKartyObrazky As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItemCeny As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItemCenyNeprihlaseny As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItemCenySklady As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItemPoSkladoch As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layGenerovatPrazdneTagy As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layObjZalozitNovuOrgAkRozdielnyEmail As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlGroupOrganizacie As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents BCheckEditKartyExpOdberatelskeCenyAjZlavy As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditKartyExpOdberatelskeCeny As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BLayoutControlItemKartyExpOdberatelskeCeny As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItemKartyExpOdberatelskeCenyAjZlavy As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layFTP As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layVarianty As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents layVyradit As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layCisloNeskladovejKartyPrePolozkuZlavy As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layGenerovatPrevadzky As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BLayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItemDalsieSklady As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layObjednavkyLinkNaStiahnutieXML As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layOdstranLokalneXmlPoOdoslani As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layExportovaneTagy As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layExportovaneTagyVratanePopisu As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layDphSadzbaZakladna As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents laySadzbaDphZnizena As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layExportKarietExportovatIbaStavy As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItemExportovatPlatne As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlGroupCenovePonuky As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents layKartyIdSkladuEshopu As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layKartyIbaZmenene As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlGroupStavyObj As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents layExportStavovObjExportovatPoZmeneStavu As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layObjKrajina As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layExportovanieKategorie As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layMena As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layTestovaciMod As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layPocetObjednavokNaJedenRequest As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layExportovatSkupinoveKartyAkoVarianty As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layNerozpisovatStavyPoSkladoch As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItemObjNenajdenaPolBodkova As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BButtonEditParametreClickEshop As ObneDor.Fw.Win.bButtonEdit
-    Friend WithEvents BCheckEditExportKarietExportovatIbaStavyLayout As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItem9 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItemObjImpTypDokladuPO As ObneDor.Fw.Win.bLayoutControlItem
 
 #Region "Init"
 

@@ -32,7 +32,7 @@ Public Class EditZlavaObratovPol
 #Region "Deklaracie objektov a premennych"
     Private ReadOnly Property ZlavaMnozstevna()
         Get
-            Return DirectCast(MyBase.EditObject, ObneDor.SelneRix.Data.tZlavaObratovaPol).Zlava
+            Return DirectCast(MyBase.EditObject, ObneDor.EcoSun.Data.tZlavaObratovaPol).Zlava
         End Get
     End Property
 #End Region
@@ -43,7 +43,7 @@ Public Class EditZlavaObratovPol
         If Me.EditMod = Fw.Win.EditMod.AppendNew Then
             ' Link to the parent before the name is read below, because the name shown comes from
             ' the linked discount.
-            If Not Me.ParentObject Is Nothing Then DirectCast(Me.EditObject, ObneDor.SelneRix.Data.tZlavaObratovaPol).Zlava = DirectCast(Me.ParentObject, ObneDor.SelneRix.Data.tZlavaObratova)
+            If Not Me.ParentObject Is Nothing Then DirectCast(Me.EditObject, ObneDor.EcoSun.Data.tZlavaObratovaPol).Zlava = DirectCast(Me.ParentObject, ObneDor.EcoSun.Data.tZlavaObratova)
         End If
 
         ' naviazem objekty GUI na premenné v XPO objekte

@@ -84,10 +84,10 @@ Public Class ExportToXmlPohoda
             Exit Sub
         End If
 
-        Dim lNastavenia As Data.NastaveniaSelneRix = CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).Nastavenia
+        Dim lNastavenia As ObneDor.EcoSun.Data.NastaveniaEcoSun = CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia
 
-        Dim danovyurad As Data.tDanovyUrad = lNastavenia.Global.VlastnaOrganizacia.DanovyUrad
-        Dim vlastnaorganizacia As Data.tOrganizacia = lNastavenia.Global.VlastnaOrganizacia
+        Dim danovyurad As ObneDor.EcoSun.Data.tDanovyUrad = lNastavenia.Global.VlastnaOrganizacia.DanovyUrad
+        Dim vlastnaorganizacia As ObneDor.EcoSun.Data.tOrganizacia = lNastavenia.Global.VlastnaOrganizacia
 
 
         Dim icdph As String = vlastnaorganizacia.ICDPH
@@ -153,7 +153,7 @@ Public Class ExportToXmlPohoda
         Dim sekvencnezoradenie As New DevExpress.Xpo.SortingCollection()
         sekvencnezoradenie.Add(New DevExpress.Xpo.SortProperty("CisloFa", DevExpress.Xpo.DB.SortingDirection.Descending))
 
-        Dim riadok As Data.tDokladFS
+        Dim riadok As ObneDor.EcoSun.Data.tDokladFS
 
         For Each riadok In MainCollection
             ' Every item gets the same version and id attributes.
@@ -198,19 +198,19 @@ Public Class ExportToXmlPohoda
                 ' In received mode every document must be a tDokladPE, or CType throws
                 ' InvalidCastException. An empty VS falls back to the invoice number as the
                 ' variable symbol.
-                If Fw.Base.ExtensionsString.IsEmpty(CType(riadok, Data.tDokladPE).VS) Then
+                If Fw.Base.ExtensionsString.IsEmpty(CType(riadok, ObneDor.EcoSun.Data.tDokladPE).VS) Then
                     lXml.PrefixElementHodnotaText("inv", "inv:symVar", String.Empty, riadok.CisloFa.ToString)
                 Else
-                    lXml.PrefixElementHodnotaText("inv", "inv:symVar", String.Empty, CType(riadok, Data.tDokladPE).VS)
+                    lXml.PrefixElementHodnotaText("inv", "inv:symVar", String.Empty, CType(riadok, ObneDor.EcoSun.Data.tDokladPE).VS)
                 End If
-                lXml.PrefixElementHodnotaText("inv", "inv:originalDocument", String.Empty, CType(riadok, Data.tDokladPE).CisloKV)
+                lXml.PrefixElementHodnotaText("inv", "inv:originalDocument", String.Empty, CType(riadok, ObneDor.EcoSun.Data.tDokladPE).CisloKV)
 
                 If riadok.Dobropis Then
                     If riadok.Polozky IsNot Nothing Then
                         ' The first item with a CisloPovodnejFA wins and the rest are not
                         ' examined. The order is that of the Polozky collection, not
                         ' PoradieRiadku.
-                        For Each polozka As Data.tPolFS In riadok.Polozky
+                        For Each polozka As ObneDor.EcoSun.Data.tPolFS In riadok.Polozky
                             If polozka.CisloPovodnejFA IsNot Nothing Then
                                 lXml.PrefixElementHodnotaText("inv", "inv:originalDocumentNumber", String.Empty, polozka.CisloPovodnejFA)
                                 povodnecislo = polozka.CisloPovodnejFA
@@ -227,8 +227,8 @@ Public Class ExportToXmlPohoda
             ' inv:date comes from DatumV, while dateTax and dateAccounting both come from Datum of
             ' the tDokladFenrevelShop.
             lXml.PrefixElementHodnotaText("inv", "inv:date", String.Empty, riadok.DatumV.ToString("yyyy-MM-dd"))
-            lXml.PrefixElementHodnotaText("inv", "inv:dateTax", String.Empty, CType(riadok, Data.tDokladFenrevelShop).Datum.ToString("yyyy-MM-dd"))
-            lXml.PrefixElementHodnotaText("inv", "inv:dateAccounting", String.Empty, CType(riadok, Data.tDokladFenrevelShop).Datum.ToString("yyyy-MM-dd"))
+            lXml.PrefixElementHodnotaText("inv", "inv:dateTax", String.Empty, CType(riadok, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.ToString("yyyy-MM-dd"))
+            lXml.PrefixElementHodnotaText("inv", "inv:dateAccounting", String.Empty, CType(riadok, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.ToString("yyyy-MM-dd"))
             lXml.PrefixElementHodnotaText("inv", "inv:dateDue", String.Empty, riadok.DatumSplatnosti.ToString("yyyy-MM-dd"))
 
             ' inv:accounting is closed inside the branches below, not after the If, because
@@ -274,7 +274,7 @@ Public Class ExportToXmlPohoda
                     lXml.EndElementText()
                     ' Dalberel received credit notes get no inv:text here. Their text is written
                     ' after the classifications, where it names the original document.
-                    If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Dalberel Then
+                    If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Dalberel Then
                         If riadok.Dobropis Then
 
                         Else
@@ -294,13 +294,13 @@ Public Class ExportToXmlPohoda
 
             ' Welnedor omits the header KV DPH classification; the item-level one is skipped the
             ' same way.
-            If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Welnedor Then
+            If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Welnedor Then
                 'vynechat
             Else
                 invoiceKVText(riadok, lXml)
             End If
 
-            If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Dalberel Then
+            If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Dalberel Then
                 If riadok.Dobropis And VePePohoda = "PE" Then
                     ' Uses povodnecislo as it was set while scanning this invoice's items, or as
                     ' left by an earlier invoice when none matched.
@@ -318,7 +318,7 @@ Public Class ExportToXmlPohoda
 
             ' Dalberel credit notes get no inv:account. All other documents get one with empty ids
             ' and accountNo.
-            If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Dalberel Then
+            If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Dalberel Then
                 If riadok.Dobropis Then
 
                 Else
@@ -340,7 +340,7 @@ Public Class ExportToXmlPohoda
             If VePePohoda = "VE" Then
                 ' In issued mode every document must be a tDokladVE for this cast. Received
                 ' invoices always get the fixed constant symbol "0308".
-                lXml.PrefixElementHodnotaText("inv", "inv:symConst", String.Empty, CType(riadok, Data.tDokladVE).KS)
+                lXml.PrefixElementHodnotaText("inv", "inv:symConst", String.Empty, CType(riadok, ObneDor.EcoSun.Data.tDokladVE).KS)
             Else
                 lXml.PrefixElementHodnotaText("inv", "inv:symConst", String.Empty, "0308")
             End If
@@ -351,7 +351,7 @@ Public Class ExportToXmlPohoda
             lXml.EndElementText()
             '<inv:lock2>false</inv:lock2>
             '<inv:markRecord>false</inv:markRecord>
-            If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Dalberel Then
+            If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Dalberel Then
                 ' inv:lock2 is written only for Dalberel credit notes; inv:markRecord is always
                 ' false.
                 If riadok.Dobropis Then
@@ -375,7 +375,7 @@ Public Class ExportToXmlPohoda
             ' For Dalberel received credit notes the original invoice is linked by number. The
             ' three EndElementText calls close sourceDocument, link and linkedDocuments, in that
             ' order.
-            If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Dalberel Then
+            If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Dalberel Then
                 If riadok.Dobropis And VePePohoda = "PE" Then
                     lXml.StartPrefixElementText("inv", "inv:linkedDocuments", String.Empty)
                     lXml.StartPrefixElementText("inv", "typ:link", String.Empty)
@@ -427,7 +427,7 @@ Public Class ExportToXmlPohoda
             If VePePohoda = "VE" Then
                 If riadokDp.DphPolozky IsNot Nothing Then
                     Dim isviaDph55 As Boolean = False
-                    For Each dph As Data.tDph In riadokDp.DphPolozky
+                    For Each dph As ObneDor.EcoSun.Data.tDph In riadokDp.DphPolozky
                         If dph.DphPlnenie IsNot Nothing Then
                             If dph.DphPlnenie.Kod = "N03" Then
                                 lXml.PrefixElementHodnotaText("inv", "typ:ids", String.Empty, "UDpdp")              'klasifikacia do EC so samozdanenim
@@ -470,7 +470,7 @@ Public Class ExportToXmlPohoda
             If VePePohoda = "VE" Then
                 Dim pdpdgnnn As Boolean = False
                 If riadokKV.DphPolozky IsNot Nothing Then
-                    For Each dph As Data.tDph In riadokKV.DphPolozky
+                    For Each dph As ObneDor.EcoSun.Data.tDph In riadokKV.DphPolozky
                         ' pdpdgnnn stops further matches, so only one typ:ids is written.
                         If Not pdpdgnnn Then
                             If dph.DphPlnenie IsNot Nothing Then
@@ -540,11 +540,11 @@ Public Class ExportToXmlPohoda
 
         lXml.StartPrefixElementText("inv", "typ:address", String.Empty)
 
-        lXml.PrefixElementHodnotaText("inv", "typ:company", String.Empty, CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov)
+        lXml.PrefixElementHodnotaText("inv", "typ:company", String.Empty, CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov)
         ' typ:name is cut to 31 characters, so a 40-character name keeps its first 31; typ:company
         ' above keeps the full name. OrganizaciaNazov must not be Nothing, or .Length throws.
-        lXml.PrefixElementHodnotaText("inv", "typ:name", String.Empty, If(CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov.Length > 31, CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov.Substring(0, 31), CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov))
-        lXml.PrefixElementHodnotaText("inv", "typ:division", String.Empty, CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.IdOrganizacie)
+        lXml.PrefixElementHodnotaText("inv", "typ:name", String.Empty, If(CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov.Length > 31, CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov.Substring(0, 31), CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov))
+        lXml.PrefixElementHodnotaText("inv", "typ:division", String.Empty, CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.IdOrganizacie)
 
         ' Without a billing address, city, street, zip and country ids are still written, empty,
         ' so both branches produce the same set of elements.
@@ -569,32 +569,32 @@ Public Class ExportToXmlPohoda
             lXml.EndElementText()
 
         End If
-        lXml.PrefixElementHodnotaText("inv", "typ:ico", String.Empty, CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.ICO)
-        lXml.PrefixElementHodnotaText("inv", "typ:dic", String.Empty, CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.DIC)
+        lXml.PrefixElementHodnotaText("inv", "typ:ico", String.Empty, CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.ICO)
+        lXml.PrefixElementHodnotaText("inv", "typ:dic", String.Empty, CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.DIC)
 
-        If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Dalberel Then
+        If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Dalberel Then
             If riadokPartner.Dobropis Then
                 ' VATPayerType payer is written only for Dalberel credit notes whose partner has
                 ' an IC DPH.
-                If CType(riadokPartner, Data.tDokladFenrevelShop).ICDPH.IsNotEmpty Then
+                If CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).ICDPH.IsNotEmpty Then
                     lXml.PrefixElementHodnotaText("inv", "typ:VATPayerType", String.Empty, "payer")
                 End If
             End If
         End If
 
-        lXml.PrefixElementHodnotaText("inv", "typ:icDph", String.Empty, If(CType(riadokPartner, Data.tDokladFenrevelShop).ICDPH.IsEmpty, "", CType(riadokPartner, Data.tDokladFenrevelShop).ICDPH))
+        lXml.PrefixElementHodnotaText("inv", "typ:icDph", String.Empty, If(CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).ICDPH.IsEmpty, "", CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).ICDPH))
 
         ' Welnedor exports an empty phone in both the billing and the ship-to address.
-        If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Welnedor Then
+        If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Welnedor Then
             lXml.PrefixElementHodnotaText("inv", "typ:phone", String.Empty, "")
         Else
-            lXml.PrefixElementHodnotaText("inv", "typ:phone", String.Empty, CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.TelefonneCislaPreTlac)
+            lXml.PrefixElementHodnotaText("inv", "typ:phone", String.Empty, CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.TelefonneCislaPreTlac)
         End If
 
-        If CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.Mail Is Nothing Then
+        If CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.Mail Is Nothing Then
             lXml.PrefixElementHodnotaText("inv", "typ:email", String.Empty, "")
         Else
-            lXml.PrefixElementHodnotaText("inv", "typ:email", String.Empty, CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.Mail.Cislo)
+            lXml.PrefixElementHodnotaText("inv", "typ:email", String.Empty, CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.Mail.Cislo)
         End If
 
         lXml.EndElementText()
@@ -608,10 +608,10 @@ Public Class ExportToXmlPohoda
 
             lXml.StartPrefixElementText("inv", "typ:shipToAddress", String.Empty)
 
-            lXml.PrefixElementHodnotaText("inv", "typ:company", String.Empty, CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov)
-            lXml.PrefixElementHodnotaText("inv", "typ:name", String.Empty, If(CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov.Length > 31, CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov.Substring(0, 31), CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov))
+            lXml.PrefixElementHodnotaText("inv", "typ:company", String.Empty, CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov)
+            lXml.PrefixElementHodnotaText("inv", "typ:name", String.Empty, If(CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov.Length > 31, CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov.Substring(0, 31), CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov))
 
-            lXml.PrefixElementHodnotaText("inv", "typ:division", String.Empty, CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.IdOrganizacie)
+            lXml.PrefixElementHodnotaText("inv", "typ:division", String.Empty, CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.IdOrganizacie)
 
             If riadokPartner.FakturacnaAdresa Is Nothing Then
 
@@ -622,17 +622,17 @@ Public Class ExportToXmlPohoda
                 lXml.PrefixElementHodnotaText("inv", "typ:street", String.Empty, riadokPartner.FakturacnaAdresa.UlicaPlusCislo)
             End If
 
-            If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Welnedor Then
+            If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Welnedor Then
                 lXml.PrefixElementHodnotaText("inv", "typ:phone", String.Empty, "")
             Else
-                lXml.PrefixElementHodnotaText("inv", "typ:phone", String.Empty, CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.TelefonneCislaPreTlac)
+                lXml.PrefixElementHodnotaText("inv", "typ:phone", String.Empty, CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.TelefonneCislaPreTlac)
             End If
 
 
-            If CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.Mail Is Nothing Then
+            If CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.Mail Is Nothing Then
                 lXml.PrefixElementHodnotaText("inv", "typ:email", String.Empty, "")
             Else
-                lXml.PrefixElementHodnotaText("inv", "typ:email", String.Empty, CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.Mail.Cislo)
+                lXml.PrefixElementHodnotaText("inv", "typ:email", String.Empty, CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.Mail.Cislo)
             End If
 
             lXml.EndElementText()
@@ -651,10 +651,10 @@ Public Class ExportToXmlPohoda
     ''' </summary>
     Public Sub invoiceVlastnaText(lXml As Fw.Win.XMLHelper)
 
-        Dim lNastavenia As Data.NastaveniaSelneRix = CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).Nastavenia
+        Dim lNastavenia As ObneDor.EcoSun.Data.NastaveniaEcoSun = CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia
 
-        Dim danovyurad As Data.tDanovyUrad = lNastavenia.Global.VlastnaOrganizacia.DanovyUrad
-        Dim vlastnaorganizacia As Data.tOrganizacia = lNastavenia.Global.VlastnaOrganizacia
+        Dim danovyurad As ObneDor.EcoSun.Data.tDanovyUrad = lNastavenia.Global.VlastnaOrganizacia.DanovyUrad
+        Dim vlastnaorganizacia As ObneDor.EcoSun.Data.tOrganizacia = lNastavenia.Global.VlastnaOrganizacia
 
 
         lXml.StartPrefixElementText("inv", "inv:myIdentity", String.Empty)
@@ -696,7 +696,7 @@ Public Class ExportToXmlPohoda
 
         lXml.StartPrefixElementText("inv", "inv:paymentType", String.Empty)
         If VePePohoda = "VE" Then
-            Select Case CType(riadokPayment, Data.tDokladVE).FormaUhrady
+            Select Case CType(riadokPayment, ObneDor.EcoSun.Data.tDokladVE).FormaUhrady
                 Case Data.eFormaUhrady.Koncept
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "draft")
                 Case Data.eFormaUhrady.Hotovost
@@ -752,9 +752,9 @@ Public Class ExportToXmlPohoda
 
         Dim riadok As Integer                               'na riadok vetve
 
-        Dim vPol As Data.tDokladOPF = Nothing
+        Dim vPol As ObneDor.EcoSun.Data.tDokladOPF = Nothing
 
-        For Each polozkaFa In riadokDetail.Polozky.Cast(Of Data.tPolFS).OrderBy(Function(x) x.PoradieRiadku)
+        For Each polozkaFa In riadokDetail.Polozky.Cast(Of ObneDor.EcoSun.Data.tPolFS).OrderBy(Function(x) x.PoradieRiadku)
             ' vPol ends as the DokladOPF of the last item, in PoradieRiadku order, that has one.
             ' Only that one advance is deducted after the loop, even when several items refer to
             ' different advances.
@@ -764,7 +764,7 @@ Public Class ExportToXmlPohoda
 
             lXml.StartPrefixElementText("inv", "inv:invoiceItem", String.Empty)
 
-            If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Welnedor Then
+            If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Welnedor Then
                 ' Under Welnedor the item text is cut to 89 characters; other setups keep it
                 ' whole. The text falls back from Nazov to the catalog name and then to the fixed
                 ' label.
@@ -773,7 +773,7 @@ Public Class ExportToXmlPohoda
             Else
                 lXml.PrefixElementHodnotaText("inv", "inv:text", String.Empty, If(polozkaFa.Nazov.IsNotEmpty, polozkaFa.Nazov, If(polozkaFa.Katalog IsNot Nothing, polozkaFa.Katalog.Nazov, "položka bez skladovej karty")))
             End If
-            If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Dalberel Then
+            If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Dalberel Then
                 ' For Dalberel received credit notes the quantity is negated: Prijem 0 and Vydaj 2
                 ' give -2. The test reads Dobropis from the item's own DokladFS, not from
                 ' riadokDetail.
@@ -1047,7 +1047,7 @@ Public Class ExportToXmlPohoda
             lXml.EndElementText()
 
 
-            If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Welnedor Then
+            If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Welnedor Then
                 'nic
             Else
                 ' Each branch closes classificationKVDPH right after its typ:ids. That makes
@@ -1114,7 +1114,7 @@ Public Class ExportToXmlPohoda
         ' Adds one advance-deduction item per invoice, only under Welnedor and only when some item
         ' referred to a DokladOPF. It is appended after all regular items. And evaluates both
         ' operands here, which is harmless because neither has side effects.
-        If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Welnedor And Not vPol Is Nothing Then
+        If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Welnedor And Not vPol Is Nothing Then
             invoiceWelnedor(vPol, lXml)
             riadok += 1
             indexPolozky += 1
@@ -1129,7 +1129,7 @@ Public Class ExportToXmlPohoda
     ''' </summary>
     Public Sub invoiceWelnedor(ByVal lDokladOPF As ObneDor.EcoSun.Data.tDokladOPF, xml As Fw.Win.XMLHelper)
         lXml.StartPrefixElementText("inv", "inv:invoiceItem", String.Empty)
-        lXml.PrefixElementHodnotaText("inv", "inv:text", String.Empty, "Odpočítaná záloha:" & lDokladOPF.CisloPF.ToString & " z " & CType(lDokladOPF, Data.tDokladFenrevelShop).Datum.ToString("dd.MM.yyyy"))
+        lXml.PrefixElementHodnotaText("inv", "inv:text", String.Empty, "Odpočítaná záloha:" & lDokladOPF.CisloPF.ToString & " z " & CType(lDokladOPF, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.ToString("dd.MM.yyyy"))
         lXml.PrefixElementHodnotaText("inv", "inv:quantity", String.Empty, "0")
         lXml.PrefixElementHodnotaText("inv", "inv:unit", String.Empty, "ks")
         lXml.PrefixElementHodnotaText("inv", "inv:payVAT", String.Empty, "false")
@@ -1184,9 +1184,9 @@ Public Class ExportToXmlPohoda
         ' Under Welnedor the rounding is Celkom minus the sum of item SpoluDPH, e.g. 100.00 −
         ' 99.97 gives 0.03. The advance-deduction line is not in Polozky, so it is not part of
         ' this sum. All other setups write 0.
-        If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Welnedor Then
+        If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Welnedor Then
             Dim lCelkom As Decimal = 0
-            For Each _polozka As Data.tPolFS In riadokSummary.Polozky
+            For Each _polozka As ObneDor.EcoSun.Data.tPolFS In riadokSummary.Polozky
                 lCelkom += _polozka.SpoluDPH
             Next
             If riadokSummary.Celkom <> lCelkom Then
@@ -1213,9 +1213,9 @@ Public Class ExportToXmlPohoda
         If uow.AplikaciaData.SpolocneAppData.Rak Then
             lXml.StartPrefixElementText("inv", "inv:foreignCurrency", String.Empty)
             lXml.StartPrefixElementText("inv", "typ:currency", String.Empty)
-            lXml.PrefixElementHodnotaText("inv", "typ:ids", String.Empty, If(CType(riadokSummary, Data.tDokladFenrevelShop).Mena IsNot Nothing, CType(riadokSummary, Data.tDokladFenrevelShop).Mena.KodMeny, "EUR"))
+            lXml.PrefixElementHodnotaText("inv", "typ:ids", String.Empty, If(CType(riadokSummary, ObneDor.EcoSun.Data.tDokladFenrevelShop).Mena IsNot Nothing, CType(riadokSummary, ObneDor.EcoSun.Data.tDokladFenrevelShop).Mena.KodMeny, "EUR"))
             lXml.EndElementText()
-            If CType(riadokSummary, Data.tDokladFenrevelShop).Kurz <> 0 Then
+            If CType(riadokSummary, ObneDor.EcoSun.Data.tDokladFenrevelShop).Kurz <> 0 Then
 
             Else
 
@@ -1239,10 +1239,10 @@ Public Class ExportToXmlPohoda
             Exit Sub
         End If
 
-        Dim lNastavenia As Data.NastaveniaSelneRix = CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).Nastavenia
+        Dim lNastavenia As ObneDor.EcoSun.Data.NastaveniaEcoSun = CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia
 
-        Dim danovyurad As Data.tDanovyUrad = lNastavenia.Global.VlastnaOrganizacia.DanovyUrad
-        Dim vlastnaorganizacia As Data.tOrganizacia = lNastavenia.Global.VlastnaOrganizacia
+        Dim danovyurad As ObneDor.EcoSun.Data.tDanovyUrad = lNastavenia.Global.VlastnaOrganizacia.DanovyUrad
+        Dim vlastnaorganizacia As ObneDor.EcoSun.Data.tOrganizacia = lNastavenia.Global.VlastnaOrganizacia
 
 
         Dim icdph As String = vlastnaorganizacia.ICDPH
@@ -1292,7 +1292,7 @@ Public Class ExportToXmlPohoda
         Dim sekvencnezoradenie As New DevExpress.Xpo.SortingCollection()
         sekvencnezoradenie.Add(New DevExpress.Xpo.SortProperty("CisloFa", DevExpress.Xpo.DB.SortingDirection.Descending))
 
-        For Each riadok As Data.tDokladFS In MainCollection
+        For Each riadok As ObneDor.EcoSun.Data.tDokladFS In MainCollection
             ' pocetKodov is both the running count and the index of the invoice being built. Every
             ' helper called below passes it as the parent index when it adds or fills nodes. It
             ' must therefore be incremented only after invoiceHeader, invoiceDetail and
@@ -1356,13 +1356,13 @@ Public Class ExportToXmlPohoda
         If VePePohoda = "VE" Then
             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader", "_inv_invoiceHeader", pocetKodov, 0, "_inv_symVar", riadokHeader.CisloFa.ToString)
         Else
-            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader", "_inv_invoiceHeader", pocetKodov, 0, "_inv_symVar", CType(riadokHeader, Data.tDokladPE).VS)
-            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader", "_inv_invoiceHeader", pocetKodov, 0, "_inv_originalDocument", CType(riadokHeader, Data.tDokladPE).VS)
+            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader", "_inv_invoiceHeader", pocetKodov, 0, "_inv_symVar", CType(riadokHeader, ObneDor.EcoSun.Data.tDokladPE).VS)
+            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader", "_inv_invoiceHeader", pocetKodov, 0, "_inv_originalDocument", CType(riadokHeader, ObneDor.EcoSun.Data.tDokladPE).VS)
         End If
 
         lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader", "_inv_invoiceHeader", pocetKodov, 0, "_inv_date", riadokHeader.DatumV.ToString("yyyy-MM-dd"))
-        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader", "_inv_invoiceHeader", pocetKodov, 0, "_inv_dateTax", CType(riadokHeader, Data.tDokladFenrevelShop).Datum.ToString("yyyy-MM-dd"))
-        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader", "_inv_invoiceHeader", pocetKodov, 0, "_inv_dateAccounting", CType(riadokHeader, Data.tDokladFenrevelShop).Datum.ToString("yyyy-MM-dd"))
+        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader", "_inv_invoiceHeader", pocetKodov, 0, "_inv_dateTax", CType(riadokHeader, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.ToString("yyyy-MM-dd"))
+        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader", "_inv_invoiceHeader", pocetKodov, 0, "_inv_dateAccounting", CType(riadokHeader, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.ToString("yyyy-MM-dd"))
         lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader", "_inv_invoiceHeader", pocetKodov, 0, "_inv_dateDue", riadokHeader.DatumSplatnosti.ToString("yyyy-MM-dd"))
 
         lXml.AddElementByParentIndex("_inv_invoiceHeader", "_inv_accounting", pocetKodov)
@@ -1402,7 +1402,7 @@ Public Class ExportToXmlPohoda
         lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_account", "_inv_account", pocetKodov, 0, "_typ_accountNo", "")
 
         If VePePohoda = "VE" Then
-            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader", "_inv_invoiceHeader", pocetKodov, 0, "_inv_symConst", CType(riadokHeader, Data.tDokladVE).KS)
+            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader", "_inv_invoiceHeader", pocetKodov, 0, "_inv_symConst", CType(riadokHeader, ObneDor.EcoSun.Data.tDokladVE).KS)
         Else
             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader", "_inv_invoiceHeader", pocetKodov, 0, "_inv_symConst", "0308")
         End If
@@ -1421,9 +1421,9 @@ Public Class ExportToXmlPohoda
         lXml.AddElementByParentIndex("_inv_invoiceHeader", "_inv_partnerIdentity", pocetKodov)
         lXml.AddElementByParentIndex("_inv_partnerIdentity", "_typ_address", pocetKodov)
 
-        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_company", CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov)
-        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_name", If(CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov.Length > 31, CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov.Substring(0, 31), CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov))
-        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_division", CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.IdOrganizacie)
+        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_company", CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov)
+        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_name", If(CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov.Length > 31, CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov.Substring(0, 31), CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov))
+        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_division", CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.IdOrganizacie)
 
         If riadokPartner.FakturacnaAdresa Is Nothing Then
             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_city", "")
@@ -1439,27 +1439,27 @@ Public Class ExportToXmlPohoda
             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address/_typ_country", "_typ_country", pocetKodov, 0, "_typ_ids", riadokPartner.FakturacnaAdresa?.Stat?.Skratka2)
         End If
 
-        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_ico", CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.ICO)
-        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_dic", CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.DIC)
-        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_icDph", If(CType(riadokPartner, Data.tDokladFenrevelShop).ICDPH.IsEmpty, "", CType(riadokPartner, Data.tDokladFenrevelShop).ICDPH))
+        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_ico", CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.ICO)
+        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_dic", CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.DIC)
+        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_icDph", If(CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).ICDPH.IsEmpty, "", CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).ICDPH))
 
-        If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Welnedor Then
+        If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Welnedor Then
             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_phone", "")
         Else
-            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_phone", CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.TelefonneCislaPreTlac)
+            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_phone", CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.TelefonneCislaPreTlac)
         End If
 
-        If CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.Mail Is Nothing Then
+        If CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.Mail Is Nothing Then
             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_email", "")
         Else
-            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_email", CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.Mail.Cislo)
+            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_address", "_typ_address", pocetKodov, 0, "_typ_email", CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.Mail.Cislo)
         End If
 
         lXml.AddElementByParentIndex("_inv_partnerIdentity", "_typ_shipToAddress", pocetKodov)
 
-        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_shipToAddress", "_typ_shipToAddress", pocetKodov, 0, "_typ_company", CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov)
-        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_shipToAddress", "_typ_shipToAddress", pocetKodov, 0, "_typ_name", If(CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov.Length > 31, CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov.Substring(0, 31), CType(riadokPartner, Data.tDokladFenrevelShop).OrganizaciaNazov))
-        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_shipToAddress", "_typ_shipToAddress", pocetKodov, 0, "_typ_division", CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.IdOrganizacie)
+        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_shipToAddress", "_typ_shipToAddress", pocetKodov, 0, "_typ_company", CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov)
+        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_shipToAddress", "_typ_shipToAddress", pocetKodov, 0, "_typ_name", If(CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov.Length > 31, CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov.Substring(0, 31), CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).OrganizaciaNazov))
+        lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_shipToAddress", "_typ_shipToAddress", pocetKodov, 0, "_typ_division", CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.IdOrganizacie)
 
         If riadokPartner.FakturacnaAdresa Is Nothing Then
             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_shipToAddress", "_typ_shipToAddress", pocetKodov, 0, "_typ_city", "")
@@ -1469,16 +1469,16 @@ Public Class ExportToXmlPohoda
             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_shipToAddress", "_typ_shipToAddress", pocetKodov, 0, "_typ_street", riadokPartner.FakturacnaAdresa.UlicaPlusCislo)
         End If
 
-        If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Welnedor Then
+        If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Welnedor Then
             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_shipToAddress", "_typ_shipToAddress", pocetKodov, 0, "_typ_phone", "")
         Else
-            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_shipToAddress", "_typ_shipToAddress", pocetKodov, 0, "_typ_phone", CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.TelefonneCislaPreTlac)
+            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_shipToAddress", "_typ_shipToAddress", pocetKodov, 0, "_typ_phone", CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.TelefonneCislaPreTlac)
         End If
 
-        If CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.Mail Is Nothing Then
+        If CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.Mail Is Nothing Then
             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_shipToAddress", "_typ_shipToAddress", pocetKodov, 0, "_typ_email", "")
         Else
-            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_shipToAddress", "_typ_shipToAddress", pocetKodov, 0, "_typ_email", CType(riadokPartner, Data.tDokladFenrevelShop).Organizacia.Mail.Cislo)
+            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_partnerIdentity/_typ_shipToAddress", "_typ_shipToAddress", pocetKodov, 0, "_typ_email", CType(riadokPartner, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.Mail.Cislo)
         End If
     End Sub
 
@@ -1486,10 +1486,10 @@ Public Class ExportToXmlPohoda
     ''' ICO is written whether or not FakturacnaAdresa exists, and no icDph element is written.
     ''' </summary>
     Public Sub invoiceVlastna()
-        Dim lNastavenia As Data.NastaveniaSelneRix = CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).Nastavenia
+        Dim lNastavenia As ObneDor.EcoSun.Data.NastaveniaEcoSun = CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia
 
-        Dim danovyurad As Data.tDanovyUrad = lNastavenia.Global.VlastnaOrganizacia.DanovyUrad
-        Dim vlastnaorganizacia As Data.tOrganizacia = lNastavenia.Global.VlastnaOrganizacia
+        Dim danovyurad As ObneDor.EcoSun.Data.tDanovyUrad = lNastavenia.Global.VlastnaOrganizacia.DanovyUrad
+        Dim vlastnaorganizacia As ObneDor.EcoSun.Data.tOrganizacia = lNastavenia.Global.VlastnaOrganizacia
 
         lXml.AddElementByParentIndex("_inv_invoiceHeader", "_inv_myIdentity", pocetKodov)
         lXml.AddElementByParentIndex("_inv_myIdentity", "_typ_address", pocetKodov)
@@ -1528,7 +1528,7 @@ Public Class ExportToXmlPohoda
             If VePePohoda = "VE" Then
                 If riadokDp.DphPolozky IsNot Nothing Then
                     Dim isviaDph55 As Boolean = False
-                    For Each dph As Data.tDph In riadokDp.DphPolozky
+                    For Each dph As ObneDor.EcoSun.Data.tDph In riadokDp.DphPolozky
                         If Not isviaDph55 Then
                             If dph.DphPlnenie IsNot Nothing Then
                                 If dph.DphPlnenie.Kod = "N03" Then
@@ -1562,7 +1562,7 @@ Public Class ExportToXmlPohoda
             If VePePohoda = "VE" Then
                 If riadokKV.DphPolozky IsNot Nothing Then
                     Dim pdpdgnnn As Boolean = False
-                    For Each dph As Data.tDph In riadokKV.DphPolozky
+                    For Each dph As ObneDor.EcoSun.Data.tDph In riadokKV.DphPolozky
                         If Not pdpdgnnn Then
                             If dph.DphPlnenie IsNot Nothing Then
                                 If dph.DphPlnenie.Kod = "N03" Then
@@ -1617,7 +1617,7 @@ Public Class ExportToXmlPohoda
     Public Sub invoicePayment(ByVal riadokPayment As ObneDor.EcoSun.Data.tDokladFS)
         If VePePohoda = "VE" Then
             lXml.AddElementByParentIndex("_inv_invoiceHeader", "_inv_paymentType", pocetKodov)
-            Select Case CType(riadokPayment, Data.tDokladVE).FormaUhrady
+            Select Case CType(riadokPayment, ObneDor.EcoSun.Data.tDokladVE).FormaUhrady
                 Case Data.eFormaUhrady.Koncept
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "draft")
                 Case Data.eFormaUhrady.Hotovost
@@ -1678,11 +1678,11 @@ Public Class ExportToXmlPohoda
 
         ' Or evaluates both operands, so Typ.TypPohybu must be non-Nothing even when Mena is set.
         ' The cast also requires a tDokladFenrevelShop.
-        If CType(riadokSummary, Data.tDokladFenrevelShop).Mena IsNot Nothing Or riadokSummary.Typ.TypPohybu.Kod = 215 Then
+        If CType(riadokSummary, ObneDor.EcoSun.Data.tDokladFenrevelShop).Mena IsNot Nothing Or riadokSummary.Typ.TypPohybu.Kod = 215 Then
             lXml.AddElementByParentIndex("_inv_invoiceSummary", "_inv_foreignCurrency", pocetKodov)
             lXml.AddElementByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceSummary/_inv_foreignCurrency", "_typ_currency", pocetKodov)
-            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceSummary/_inv_foreignCurrency/_typ_currency", "_typ_currency", pocetKodov, 0, "_typ_ids", If(CType(riadokSummary, Data.tDokladFenrevelShop).Mena IsNot Nothing, CType(riadokSummary, Data.tDokladFenrevelShop).Mena.KodMeny, "EUR"))
-            If CType(riadokSummary, Data.tDokladFenrevelShop).Kurz <> 0 Then
+            lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceSummary/_inv_foreignCurrency/_typ_currency", "_typ_currency", pocetKodov, 0, "_typ_ids", If(CType(riadokSummary, ObneDor.EcoSun.Data.tDokladFenrevelShop).Mena IsNot Nothing, CType(riadokSummary, ObneDor.EcoSun.Data.tDokladFenrevelShop).Mena.KodMeny, "EUR"))
+            If CType(riadokSummary, ObneDor.EcoSun.Data.tDokladFenrevelShop).Kurz <> 0 Then
 
             Else
 
@@ -1702,7 +1702,7 @@ Public Class ExportToXmlPohoda
     Public Sub invoiceDetail(ByVal riadokDetail As ObneDor.EcoSun.Data.tDokladFS, ByRef indexPolozky As Integer)
         Dim riadok As Integer = 0
 
-        For Each polozka In riadokDetail.Polozky.Cast(Of Data.tPolFS).OrderBy(Function(x) x.PoradieRiadku)
+        For Each polozka In riadokDetail.Polozky.Cast(Of ObneDor.EcoSun.Data.tPolFS).OrderBy(Function(x) x.PoradieRiadku)
             lXml.AddElementByParentIndex("_inv_invoiceDetail", "_inv_invoiceItem", pocetKodov)
             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_text", If(polozka.Nazov.IsNotEmpty, polozka.Nazov, If(polozka.Katalog IsNot Nothing, polozka.Katalog.Nazov, "položka bez skladovej karty")))
             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_quantity", (polozka.Prijem + polozka.Vydaj).ToStringInvariant(3, 3))
@@ -1805,10 +1805,10 @@ Public Class ExportToXmlPohoda
 
             ' Same rule as in invoiceSummary: both operands are evaluated, and the test reads the
             ' item's own DokladFS rather than riadokDetail.
-            If CType(polozka.DokladFS, Data.tDokladFenrevelShop).Mena IsNot Nothing Or polozka.DokladFS.Typ.TypPohybu.Kod = 215 Then
+            If CType(polozka.DokladFS, ObneDor.EcoSun.Data.tDokladFenrevelShop).Mena IsNot Nothing Or polozka.DokladFS.Typ.TypPohybu.Kod = 215 Then
                 lXml.AddElementByParentIndex("_inv_invoiceItem", "_inv_foreignCurrency", indexPolozky)
                 lXml.AddElementByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_foreignCurrency", "_typ_currency", indexPolozky)
-                lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_foreignCurrency/_typ_currency", "_typ_currency", indexPolozky, riadok, "_typ_ids", If(CType(polozka.DokladFS, Data.tDokladFenrevelShop).Mena IsNot Nothing, CType(polozka.DokladFS, Data.tDokladFenrevelShop).Mena.KodMeny, "EUR"))
+                lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_foreignCurrency/_typ_currency", "_typ_currency", indexPolozky, riadok, "_typ_ids", If(CType(polozka.DokladFS, ObneDor.EcoSun.Data.tDokladFenrevelShop).Mena IsNot Nothing, CType(polozka.DokladFS, ObneDor.EcoSun.Data.tDokladFenrevelShop).Mena.KodMeny, "EUR"))
                 If polozka.CmCenaBezDph <> 0 Then
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_foreignCurrency", "_inv_foreignCurrency", indexPolozky, riadok, "_typ_unitPrice", polozka.CmCenaBezDph.ToStringInvariant(3, 3))
                 Else

@@ -8,12 +8,7 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class FormFenrevelAnalytika
     Inherits ObneDor.Fw.Win.bXtraForm
 
-    Private Sekcia As String
 
-    Friend WithEvents gridSuhrn As Fw.Win.bGridControl
-    Friend WithEvents spinMnozstvo As Fw.Win.bSpinEdit
-    Friend WithEvents checkMnozstvoAbsolutne As Fw.Win.bCheckEdit
-    Friend WithEvents spinMnozstvoAbsolutne As Fw.Win.bSpinEdit
 
     Private Function VybratePolozky() As List(Of FenrevelAnalytikaPolozka)
         ' When the filter changed after loading, the result is stale and nothing counts as

@@ -27,33 +27,9 @@ Namespace EcoSun.Win.Fenrevel
     Partial Public Class FormFenrevelAnalytika
         Inherits bXtraForm
 
-        Private Zrusenie As CancellationTokenSource
-        Private ParametreProduktov As Dictionary(Of String, FenrevelAnalytikaScenare.ParametreProduktu)
         Private TabulkaParametrov, TabulkaPenaznychParametrov, TabulkaCielov As DataTable
-        Private Ciele As Dictionary(Of String, FenrevelAnalytikaMesacnyCiel)
-        Private KnihaPohladov As FenrevelAnalytikaKnihaPohladov
         Private PohladyInicializovane, ChybaSuboruPohladov As Boolean
 
-        Friend WithEvents PanelScenar As System.Windows.Forms.FlowLayoutPanel
-        Friend WithEvents cmbPlanSkupina As ObneDor.Fw.Win.bComboBoxEdit
-        Friend WithEvents lblPlanSkupina As ObneDor.Fw.Win.bLabelControl
-        Friend WithEvents btnReset As ObneDor.Fw.Win.bSimpleButton
-        Friend WithEvents btnGrafVyberu As ObneDor.Fw.Win.bSimpleButton
-        Friend WithEvents btnOtvorDoklad As ObneDor.Fw.Win.bSimpleButton
-        Friend WithEvents btnDetail As ObneDor.Fw.Win.bSimpleButton
-        Friend WithEvents btnExport As ObneDor.Fw.Win.bSimpleButton
-        Friend WithEvents txtMetodika As ObneDor.Fw.Win.bMemoEdit
-        Friend WithEvents lblProdukt As ObneDor.Fw.Win.bLabelControl
-        Friend WithEvents lblPartner As ObneDor.Fw.Win.bLabelControl
-        Friend WithEvents lblSklad As ObneDor.Fw.Win.bLabelControl
-        Friend WithEvents PanelPorovnanie As System.Windows.Forms.FlowLayoutPanel
-        Friend WithEvents PanelPlanZasob As System.Windows.Forms.FlowLayoutPanel
-        Friend WithEvents kartaParametreScenara As DevExpress.XtraTab.XtraTabPage
-        Friend WithEvents viewParametreScenara As ObneDor.Fw.Win.bGridView
-        Friend WithEvents btnProduktyPrepocitaj As ObneDor.Fw.Win.bSimpleButton
-        Friend WithEvents lblParametreScenara As ObneDor.Fw.Win.bLabelControl
-        Friend WithEvents cmbObdobie As ObneDor.Fw.Win.bComboBoxEdit
-        Friend WithEvents cmbUlozenyPohlad As ObneDor.Fw.Win.bComboBoxEdit
 #Region "Filtre"
 
         Private Sub Filtre_EditValueChanged(sender As Object, e As EventArgs) _

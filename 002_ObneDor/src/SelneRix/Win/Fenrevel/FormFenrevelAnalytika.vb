@@ -8,45 +8,10 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class FormFenrevelAnalytika
     Inherits bXtraForm
 
-    Friend WithEvents cmbPrehlad As bComboBoxEdit
-    Friend WithEvents cmbZdroj As bComboBoxEdit
-    Friend WithEvents cmbClenenie As bComboBoxEdit
-    Friend WithEvents datumOd As bDateEdit
-    Friend WithEvents datumDo As bDateEdit
-    Friend WithEvents txtProdukt As bTextEdit
-    Friend WithEvents txtPartner As bTextEdit
-    Friend WithEvents txtSklad As bTextEdit
-    Friend WithEvents txtZakazka As bTextEdit
-    Friend WithEvents txtStredisko As bTextEdit
-    Friend WithEvents lblStav As bLabelControl
-    Friend WithEvents karty As DevExpress.XtraTab.XtraTabControl
-    Friend WithEvents kartaDetail As DevExpress.XtraTab.XtraTabPage
-    Friend WithEvents graf As ChartControl
-    Friend WithEvents viewSuhrn As bGridView
-    Friend WithEvents gridDetail As bGridControl
-    Friend WithEvents viewDetail As bGridView
-    Friend WithEvents cmbKrivka1 As bComboBoxEdit
-    Friend WithEvents cmbKrivka2 As bComboBoxEdit
-    Friend WithEvents cmbKrivka3 As bComboBoxEdit
-    Friend WithEvents cmbPorovnanie As bComboBoxEdit
-    Friend WithEvents datumPorovnanieOd As bDateEdit
-    Friend WithEvents datumPorovnanieDo As bDateEdit
 
 #Region "Zdrojové premenné"
 
     ' Zoskupenie filtra, zdroja, dát a zobrazenia.
-    Private DataPrehladu As FenrevelAnalytikaData
-    Private Vysledok As FenrevelAnalytikaVysledok
-    Private NacitanyFilter As FenrevelAnalytikaFilter
-    Private Inicializujem As Boolean
-    Private FilterZmeneny As Boolean
-    Private KreslimGraf As Boolean
-    Private SnimkaPriOtvoreni As FenrevelAnalytikaData
-    Private FilterPriOtvoreni As FenrevelAnalytikaFilter
-    Private PresnyFilter As FenrevelAnalytikaFilter
-    Private PolozkyDetailu As List(Of FenrevelAnalytikaPolozka)
-    Private PopisVyberu As String
-    Private DetailPohlad As FenrevelAnalytikaUlozenyGrid
 
 #End Region
 

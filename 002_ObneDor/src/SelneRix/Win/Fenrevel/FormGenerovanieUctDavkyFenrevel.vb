@@ -11,37 +11,8 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class FormGenerovanieUctDavkyFenrevel
     Inherits bXtraFormParam
 
-    Public gdo As GenerovanieDavkyOasis
-    Dim loadovane As Boolean
 
-    Friend WithEvents BRadioGroupRozsah As ObneDor.Fw.Win.bRadioGroup
-    Friend WithEvents BCheckEditFV As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditFD As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BDateEditOd As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BDateEditDo As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents LayoutControlItemDateOd As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutControlItemDateDo As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents bLookUpEditObdobie As ObneDor.Fw.Win.bLookUpEdit
-    Friend WithEvents LayoutControlItemObdobie As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents lblPomlckaDatumy As DevExpress.XtraLayout.SimpleLabelItem
-    Friend WithEvents LayoutControlItemObdobie1 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutControlItemObdobie2 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents grpZaokruhlenie As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents BRadioGroupZaokRozdiely As ObneDor.Fw.Win.bRadioGroup
-    Friend WithEvents LayoutControlItemObdobie3 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutControlItemObdobie4 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BDateEditHromDokl As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents layDatumHromadny As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCheckEditVE As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditVI As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditPE As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditPI As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BRadioGroupSklad As ObneDor.Fw.Win.bRadioGroup
-    Friend WithEvents BCheckEditUkoloveListkyNNV As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents layUkoloveListky As ObneDor.Fw.Win.bLayoutControlItem
 
-    Friend WithEvents layTypDokladu As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents layFaHromadne As Fw.Win.bLayoutControlItem
 
     ''' <summary>
     ''' Recomputes which option fields are visible. Each group is hidden first and then shown for

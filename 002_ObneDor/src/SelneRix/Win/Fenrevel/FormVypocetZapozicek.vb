@@ -18,26 +18,13 @@ Namespace EcoSun.Win.Fenrevel
     Partial Public Class FormVypocetZapozicek
         Inherits bXtraForm
 
-        Private ADE As AplikaciaDataSelneRix
-        Private AWE As AplikaciaWinSelneRix
 
-        Private lInfoList As InfoList
 
-        Private PocetFA As Integer
-        Private PocetZakaz As Integer
 
-        Private Uow As UnitOfWorkSelneRix
-        Private EditParamUow As UnitOfWorkSelneRix
 
-        Private Zoznam As XPCollectionSun(Of tKartaStavPripad.tGenerovanieZapozicky)
 
-        Public EditCollection As XPCollectionSun
-        Public EditObject As XPObjectObneDor
 
-        Private CenovaHladina As eCenoveHladiny
 
-        Friend WithEvents UPanelGridZoznam As ObneDor.Fw.Win.uPanelGrid
-        Friend WithEvents BImageComboBoxEditCena As ObneDor.Fw.Win.bImageComboBoxEdit
 
         Private Shared Sub PridajPolozkyDokladuZapozicky(ByVal doklad As tDokladVE, ByVal podklady As List(Of tKartaStavPripad.tGenerovanieZapozicky), ByVal samostatnyDoklad As Boolean)
             Dim uow = doklad.Uow

@@ -8,28 +8,10 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class FormZmenaCien
     Inherits ObneDor.Fw.Win.bXtraForm
 
-    Private defaultTypVyberu As Fw.Data.eTypVyberu
-    Private uPanel As ObneDor.Fw.Win.uPanelGrid
     ''' <summary>
     ''' Shared, so one chosen price list is seen by every instance of this form until it is reset.
     ''' </summary>
-    Private Shared cennik As tCennik
 
-    Friend WithEvents BCalcEditValue As Fw.Win.bCalcEdit
-    Friend WithEvents BLookUpEditTypZmeny As Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BLookUpEditTypVyberu As Fw.Win.bImageComboBoxEdit
-    Friend WithEvents LayoutControlItem15 As Fw.Win.bLayoutControlItem
-    Friend WithEvents BCheckEditCenaNakup As Fw.Win.bCheckEdit
-    Friend WithEvents BImageComboBoxEditZmenaPrirazky As Fw.Win.bImageComboBoxEdit
-    Friend WithEvents layPrirazkaZmena As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents layPrirazkaHodnota As Fw.Win.bLayoutControlItem
-    Friend WithEvents layPrirazkaText As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BImageComboBoxEditZaokruhlovanie As Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BLayoutControlItemZaokruhlovanie As Fw.Win.bLayoutControlItem
-    Friend WithEvents layNaZakladeCeny As Fw.Win.bLayoutControlItem
-    Friend WithEvents BTextEditNakCennik As Fw.Win.bTextEdit
-    Friend WithEvents BLayoutControlItemNC As Fw.Win.bLayoutControlItem
-    Friend WithEvents BImageComboBoxEditNaZakladeCeny As Fw.Win.bImageComboBoxEdit
 
     ''' <summary>
     ''' Returns card Oids when dajKartyNamiestoKatalogov is True, otherwise catalogue Oids, for the
@@ -210,11 +192,7 @@ Partial Public Class FormZmenaCien
         Protected Const NEV As String = "Neviazana"
         Protected Const PLATNOST_CENY As String = "PlatnostCeny"
 
-        Private nastaveniaOasis As tNastaveniaOasisGlobal
         Protected layoutControl As bLayoutControl
-        Protected _dateValue As DateTime
-        Protected _value As String
-        Protected _typZmeny As eZmenaCeny
         Private _tovaroveSkupiny As String
 
         Public Sub New(ByVal lLayoutControl As Fw.Win.bLayoutControl, ByVal lNastaveniaOasis As tNastaveniaOasisGlobal, Optional panelPrehladavania As uPanelGrid = Nothing)

@@ -8,25 +8,7 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class FormZmenaCienAKopia
     Inherits ObneDor.Fw.Win.bXtraForm
 
-    Private Uow As UnitOfWorkSelneRix
 
-    Friend WithEvents BLookUpEditTypZmeny As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BLookUpEditTypVyberu As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BImageComboBoxEditZaokruhlovanie As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BImageComboBoxEditNaZakladeCeny As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BCheckedComboBoxEditTovarSkupiny As ObneDor.Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents BCheckEditKopia As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BDateEditDo As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BDateEditOd As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BImageComboBoxEditPlatnost As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BLayoutControlGroupKopia As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents BDateEditPovodnyPlatnostOd As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BImageComboBoxEditPlatnostPovodny As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BDateEditPlatnostPovodnyDo As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BCheckedComboBoxEditkategoria2 As ObneDor.Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents BCheckedComboBoxEditkategoria1 As ObneDor.Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents BImageComboBoxEditZachovatCeny As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BCheckedComboBoxEditVybraneKarty As ObneDor.Fw.Win.bCheckedComboBoxEdit
 
     Private Sub Inicializacia()
         ' Skipped in the designer so binding and database queries do not run there.

@@ -28,7 +28,7 @@ Partial Class GridExpediciaSarze
         Me.BXtraTabControl1 = New ObneDor.Fw.Win.bXtraTabControl()
         Me.tabPolozky = New ObneDor.Fw.Win.bXtraTabPage()
         Me.tabDoklady = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.UPanelGridExpedicia = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridExpediciaSarze()
+        Me.UPanelGridExpedicia = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridExpediciaSarze()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.BLayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.SimpleSeparator1 = New DevExpress.XtraLayout.SimpleSeparator()

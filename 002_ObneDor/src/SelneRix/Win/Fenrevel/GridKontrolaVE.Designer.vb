@@ -39,7 +39,7 @@ Partial Class GridKontrolaVE
         Me.SimpleButtonOK = New DevExpress.XtraEditors.SimpleButton()
         Me.BCalcEditMnozstvo = New ObneDor.Fw.Win.bCalcEdit()
         Me.BTextEditEAN = New ObneDor.Fw.Win.bTextEdit()
-        Me.UPanelGridKontrolaVE = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridKontrolaVE()
+        Me.UPanelGridKontrolaVE = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridKontrolaVE()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.BLayoutControlItemEAN = New ObneDor.Fw.Win.bLayoutControlItem()

@@ -31,7 +31,7 @@ Public Class GridKontrolaVE
         Me.lDoklad = doklad
         Me.oAplikaciaWin = lAplikaciaWin
         ' Must exist before Load, which queries the lines through it.
-        dUow = New Data.UnitOfWorkSelneRix(Me.AplikaciaData)
+        dUow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(Me.AplikaciaData)
         ' Toto volanie je vyžadované dizajnérom.
         InitializeComponent()
         ' Pridajte všetky inicializačné práce po volaní InitializeComponent().
@@ -42,11 +42,11 @@ Public Class GridKontrolaVE
         If Not DesignMode Then
             'za ucel ma iba vytvorit us, aby ked sa mi zmeni stav polozky ... alebo cokolvek ine, aby nenastali problemy
             '- XPCollection is not allowed to filter or sort data when it's used as a collection property of a persistent class.
-            Data = New Fw.Data.XPCollectionSun(Of Data.tPolFS)(dUow, False)
+            Data = New Fw.Data.XPCollectionSun(Of ObneDor.EcoSun.Data.tPolFS)(dUow, False)
             ' Only lines of this document that have a catalog card and a Charakter other than 30
             ' are loaded, and none at all once shipping is already ordered. Filling by AddRange
             ' keeps the collection free to filter and sort.
-            Data.AddRange(New DevExpress.Xpo.XPQuery(Of Data.tPolFS)(dUow).Where(Function(p) p.DokladFS.Oid = lDoklad.Oid AndAlso p.DokladVE.ObjednanaPreprava = False AndAlso p.Katalog IsNot Nothing AndAlso p.Katalog.Charakter <> 30))
+            Data.AddRange(New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tPolFS)(dUow).Where(Function(p) p.DokladFS.Oid = lDoklad.Oid AndAlso p.DokladVE.ObjednanaPreprava = False AndAlso p.Katalog IsNot Nothing AndAlso p.Katalog.Charakter <> 30))
             UPanelGridKontrolaVE.ZakazEdit = True
             UPanelGridKontrolaVE.NechcemNovyDvojklik = True
             UPanelGridKontrolaVE.NieBaseGridDvojklik = True
@@ -65,11 +65,11 @@ Public Class GridKontrolaVE
         Select Case page.Name
             Case BXtraTabPageObrazky.Name
                 Dim oPanelPreObrazky = New PanelPreObrazky
-                UPanelGridKontrolaVE.oFwObrazkovyHelper = New ObrazkovyHelperKarty(Me.AplikaciaWin, UPanelGridKontrolaVE, Nothing, False, GetType(Data.tPolFS))
+                UPanelGridKontrolaVE.oFwObrazkovyHelper = New ObrazkovyHelperKarty(Me.AplikaciaWin, UPanelGridKontrolaVE, Nothing, False, GetType(ObneDor.EcoSun.Data.tPolFS))
 
                 page.AddUserControl(oPanelPreObrazky, Nothing)
                 UPanelGridKontrolaVE.oFwObrazkovyHelper.InitAsPanelObrazkov(oPanelPreObrazky, "Karty", "Katalogová karta", True, Me.AplikaciaWin.AplikaciaData.NastaveniaFw.Global.CestaPreObrazky,
-                                                                            CType(Me.AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.GlobalOasis.CestaPreEditorHTML, -1)
+                                                                            CType(Me.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.GlobalOasis.CestaPreEditorHTML, -1)
         End Select
     End Sub
     ''' <summary>
@@ -191,7 +191,7 @@ Public Class GridKontrolaVE
         lDoklad.DeepReload(False)
         ' With DajOtazku False (the Expedícia button) this check is skipped. NastavPocetBalikov
         ' still blocks incomplete scans when Baz is set. An empty collection passes All.
-        If DajOtazku AndAlso (Data.All(Of Data.tPolFS)(Function(x) x.Vydaj = x.MnozstvoScan) = False) Then
+        If DajOtazku AndAlso (Data.All(Of ObneDor.EcoSun.Data.tPolFS)(Function(x) x.Vydaj = x.MnozstvoScan) = False) Then
             Return False
         End If
         ' Scanned quantities must be committed first, because NastavPocetBalikov reloads the
@@ -213,10 +213,10 @@ Public Class GridKontrolaVE
         ' PrilohaPreDoklad is shared state. It is cleared first so that only an attachment set
         ' during this call is added after the unit of work closes.
         CalririoService.PrilohaPreDoklad = (String.Empty, String.Empty, String.Empty)
-        Dim List As New List(Of Data.tDokladVE)
+        Dim List As New List(Of ObneDor.EcoSun.Data.tDokladVE)
         If OidDoklad = Guid.Empty OrElse oAplikaciaWin?.AplikaciaData Is Nothing Then Return False
-        Dim ade As Data.AplikaciaDataSelnerix = CType(oAplikaciaWin.AplikaciaData, Data.AplikaciaDataSelnerix)
-        Using dUow = New Data.UnitOfWorkSelneRix(ade)
+        Dim ade As ObneDor.EcoSun.Data.AplikaciaDataEcosun = CType(oAplikaciaWin.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun)
+        Using dUow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(ade)
             Dim ldoklad = dUow.FindObject(Of Data.tDokladVE)(CriteriaOperator.Parse("Oid=?", OidDoklad))
             If ldoklad Is Nothing Then Return False
             If ldoklad.ObjednanaPreprava Then
@@ -329,7 +329,7 @@ Public Class GridKontrolaVE
         End Using
         ' The attachment is added in a fresh unit of work, after the one above is disposed.
         If CalririoService.PrilohaPreDoklad.Item1 <> String.Empty Then
-            Using dUow = New Data.UnitOfWorkSelneRix(ade)
+            Using dUow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(ade)
                 Dim ldoklad = dUow.FindObject(Of Data.tDokladVE)(CriteriaOperator.Parse("Oid=?", OidDoklad))
                 With CalririoService.PrilohaPreDoklad : CalririoService.PridajDokladuPrilohu(ade, ldoklad, .Item1, .Item2, .Item3) : End With
                 dUow.CommitChanges()
@@ -347,10 +347,10 @@ Public Class GridKontrolaVE
             If count > 0 Then
                 ' With GLS multi-warehouse on, the API key comes from the warehouse of the first
                 ' line only.
-                Dim calririoApi = CType(CType(ldoklad, Data.tDokladFS).Polozky(0), Data.tPolFS).SkladKarta?.Sklad?.CalririoAPIKey
+                Dim calririoApi = CType(CType(ldoklad, ObneDor.EcoSun.Data.tDokladFS).Polozky(0), ObneDor.EcoSun.Data.tPolFS).SkladKarta?.Sklad?.CalririoAPIKey
                 ' The flag passed is True only when the first line's warehouse exists and has
                 ' CalririoUseDemoUrl set.
-                Dim produkcne = If(CType(CType(ldoklad, Data.tDokladFS).Polozky(0), Data.tPolFS).SkladKarta?.Sklad Is Nothing OrElse Not If(CType(CType(ldoklad, Data.tDokladFS).Polozky(0), Data.tPolFS).SkladKarta?.Sklad.CalririoUseDemoUrl, False), 0, 1) <> 0
+                Dim produkcne = If(CType(CType(ldoklad, ObneDor.EcoSun.Data.tDokladFS).Polozky(0), ObneDor.EcoSun.Data.tPolFS).SkladKarta?.Sklad Is Nothing OrElse Not If(CType(CType(ldoklad, ObneDor.EcoSun.Data.tDokladFS).Polozky(0), ObneDor.EcoSun.Data.tPolFS).SkladKarta?.Sklad.CalririoUseDemoUrl, False), 0, 1) <> 0
                 Calririo = New CalririoService(aDE, calririoApi, produkcne)
             End If
         Else

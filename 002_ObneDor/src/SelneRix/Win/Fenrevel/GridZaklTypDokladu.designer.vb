@@ -23,7 +23,7 @@ Partial Class GridZaklTypDokladu
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridZaklTypDokladu))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridDPHPLn = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridDphPleneniePreTyp()
+        Me.UPanelGridDPHPLn = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridDphPleneniePreTyp()
         Me.UPanelGridSelneRixCiselnikTypDokladu = New ObneDor.Fw.Win.uPanelGrid()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()

@@ -23,8 +23,8 @@ Public Class GridZaklTypDokladu
 
         ' Skipped in the designer, so no unit of work is created and no data is queried there.
         If Fw.Base.Systemove.IsDesignMode = False Then
-            Dim lUow As New SelneRix.Data.UnitOfWorkSelneRix(AplikaciaData)
-            Dim lXPServerCollectionSourceZItemDPHPlneniePreTyp As New Fw.Data.XPServerCollectionSourceSun(lUow, GetType(SelneRix.Data.tTypPohybu), GridFormParam.Criteria, False)
+            Dim lUow As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(AplikaciaData)
+            Dim lXPServerCollectionSourceZItemDPHPlneniePreTyp As New Fw.Data.XPServerCollectionSourceSun(lUow, GetType(ObneDor.EcoSun.Data.tTypPohybu), GridFormParam.Criteria, False)
             UPanelGridSelneRixCiselnikTypDokladu.InitAsParent(lXPServerCollectionSourceZItemDPHPlneniePreTyp, Nothing, AplikaciaWin, False, False)
 
             ' Hiding these buttons and setting the disabled flags below keeps the list read-only.

@@ -36,24 +36,24 @@ Public Class ImportIneCsvShellFakturaDosla
         End If
 
         InitValues()
-        Dim Uow As New SelneRix.Data.UnitOfWorkSelneRix(AplikaciaData)
+        Dim Uow As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(AplikaciaData)
         ' The default folder is ZatazenkaCesta from the GlobalOasis settings with "\out" appended.
         Me.BButtonEditAdresar.Text = Uow.AplikaciaDataSelneRix.Nastavenia.GlobalOasis.ZatazenkaCesta & "\out"
     End Sub
 
     Private Sub InitValues()
-        Dim Uow As New SelneRix.Data.UnitOfWorkSelneRix(AplikaciaData)
+        Dim Uow As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(AplikaciaData)
 
         'BLookUpEditTypDokladu
         Dim cMojeDokladyCrit As String = "TypPohybu.Kod = 100"
         ' Only document types with TypPohybu.Kod 100 are offered.
-        Dim lDokladTyp As Fw.Data.XPCollectionSun = New Fw.Data.XPCollectionSun(Uow, GetType(SelneRix.Data.tDokladTyp), DevExpress.Data.Filtering.CriteriaOperator.Parse(cMojeDokladyCrit))
+        Dim lDokladTyp As Fw.Data.XPCollectionSun = New Fw.Data.XPCollectionSun(Uow, GetType(ObneDor.EcoSun.Data.tDokladTyp), DevExpress.Data.Filtering.CriteriaOperator.Parse(cMojeDokladyCrit))
         Fw.Win.SpolFun.BindXpoLookup(BLookUpEditTypDokladu, propertyNameCode:="Kod", xpoCollectionSource:=lDokladTyp, propertyNameID:="Oid", columnsToDisplay:={"Kod", "Nazov"})
 
         'BLookUpEditDodavatel
         Dim lcrit As String = "Neplatny = False"
         ' Suppliers are limited to organizations not flagged Neplatny.
-        Dim lSklCollection As Fw.Data.XPCollectionSun = New Fw.Data.XPCollectionSun(Uow, GetType(SelneRix.Data.tOrganizacia), DevExpress.Data.Filtering.CriteriaOperator.Parse(lcrit))
+        Dim lSklCollection As Fw.Data.XPCollectionSun = New Fw.Data.XPCollectionSun(Uow, GetType(ObneDor.EcoSun.Data.tOrganizacia), DevExpress.Data.Filtering.CriteriaOperator.Parse(lcrit))
         Fw.Win.SpolFun.BindXpoLookup(BLookUpEditDodavatel, propertyNameCode:="Nazov", xpoCollectionSource:=lSklCollection, propertyNameID:="Oid", columnsToDisplay:={"ICO", "Nazov"})
     End Sub
     Private Function Validator() As Boolean
@@ -190,10 +190,10 @@ Public Class ImportIneCsvShellFakturaDosla
         ' Roztriedenie dat a vytvaranie objektov FA.
         Fw.Win.AplikaciaWin.AktualizujProgress(pSubor.FullName, String.Empty, lPocetRiadkov.ToString, nProgres:=-1, zobrazProgBar:=True, zobrazCancelButton:=False)
 
-        Dim Uow As New SelneRix.Data.UnitOfWorkSelneRix(AplikaciaData)
-        Dim Hlavicka As SelneRix.Data.tDokladPE = Nothing
-        Dim Pol As SelneRix.Data.tPolFS = Nothing
-        Dim SaldoPol As SelneRix.Data.tSaldoPol = Nothing
+        Dim Uow As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(AplikaciaData)
+        Dim Hlavicka As ObneDor.EcoSun.Data.tDokladPE = Nothing
+        Dim Pol As ObneDor.EcoSun.Data.tPolFS = Nothing
+        Dim SaldoPol As ObneDor.EcoSun.Data.tSaldoPol = Nothing
 
         Dim cisloOP As String = ""
         Dim StrDPH As String = ""
@@ -324,10 +324,10 @@ Public Class ImportIneCsvShellFakturaDosla
         ' Roztriedenie dat a vytvaranie objektov FA.
 
 
-        Dim mySession As New SelneRix.Data.UnitOfWorkSelneRix(AplikaciaData)
-        Dim mydok As SelneRix.Data.tDokladPE = Nothing
-        Dim Pol As SelneRix.Data.tPolFS = Nothing
-        Dim SaldoPol As SelneRix.Data.tSaldoPol = Nothing
+        Dim mySession As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(AplikaciaData)
+        Dim mydok As ObneDor.EcoSun.Data.tDokladPE = Nothing
+        Dim Pol As ObneDor.EcoSun.Data.tPolFS = Nothing
+        Dim SaldoPol As ObneDor.EcoSun.Data.tSaldoPol = Nothing
 
         Dim cisloOP As String = ""
         Dim StrDPH As String = ""
@@ -442,10 +442,10 @@ Public Class ImportIneCsvShellFakturaDosla
         ' Roztriedenie dat a vytvaranie objektov FA.
 
 
-        Dim mySession As New SelneRix.Data.UnitOfWorkSelneRix(AplikaciaData)
-        Dim mydok As SelneRix.Data.tDokladPE = Nothing
-        Dim Pol As SelneRix.Data.tPolFS = Nothing
-        Dim SaldoPol As SelneRix.Data.tSaldoPol = Nothing
+        Dim mySession As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(AplikaciaData)
+        Dim mydok As ObneDor.EcoSun.Data.tDokladPE = Nothing
+        Dim Pol As ObneDor.EcoSun.Data.tPolFS = Nothing
+        Dim SaldoPol As ObneDor.EcoSun.Data.tSaldoPol = Nothing
 
         Dim cisloOP As String = ""
         Dim StrDPH As String = ""
@@ -750,8 +750,8 @@ Public Class ImportIneCsvShellFakturaDosla
         Dim contiSklad As tSklad
         Dim StrSuma As String = ""
         ' Both lookups use warehouse "00", the one named on the form label.
-        contiSklad = Uow.FindObject(Of SelneRix.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), iCislo))
-        If contiSklad Is Nothing Then contiSklad = Uow.FindObject(Of SelneRix.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), "00"))
+        contiSklad = Uow.FindObject(Of ObneDor.EcoSun.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), iCislo))
+        If contiSklad Is Nothing Then contiSklad = Uow.FindObject(Of ObneDor.EcoSun.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), "00"))
 
         If PHM_DPH = "PHM" Then
             strCisloKatalog = pRiadok.Split(";")(19).Trim & ","
@@ -841,8 +841,8 @@ Public Class ImportIneCsvShellFakturaDosla
         Dim contiSklad As tSklad
         Dim strPHM_DPH As String = ""
         Dim strSuma As String = ""
-        contiSklad = Uow.FindObject(Of SelneRix.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), iCislo))
-        If contiSklad Is Nothing Then contiSklad = Uow.FindObject(Of SelneRix.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), "00"))
+        contiSklad = Uow.FindObject(Of ObneDor.EcoSun.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), iCislo))
+        If contiSklad Is Nothing Then contiSklad = Uow.FindObject(Of ObneDor.EcoSun.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), "00"))
 
         If PHM_DPH = "PHM" Then
             strCisloKatalog = lLIst.GetCellValue(19, iRiadok).TextValue.Trim & ","
@@ -936,8 +936,8 @@ Public Class ImportIneCsvShellFakturaDosla
         Dim strPHM_DPH As String = ""
         Dim strSuma As String = ""
         Dim tt As String = ""
-        contiSklad = Uow.FindObject(Of SelneRix.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), iCislo))
-        If contiSklad Is Nothing Then contiSklad = Uow.FindObject(Of SelneRix.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), "00"))
+        contiSklad = Uow.FindObject(Of ObneDor.EcoSun.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), iCislo))
+        If contiSklad Is Nothing Then contiSklad = Uow.FindObject(Of ObneDor.EcoSun.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), "00"))
 
         If PHM_DPH = "PHM" Then
             strCisloKatalog = lLIst.GetCellValue(19, iRiadok).TextValue.Trim & ","
@@ -1092,13 +1092,13 @@ Public Class ImportIneCsvShellFakturaDosla
     ''' </summary>
     Private Function ZalozKartu(pRiadok As String, Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun, iCislo As String, contiSklad As ObneDor.EcoSun.Data.tSklad, strMJ As String) As ObneDor.EcoSun.Data.tKarta
         Dim GUID As New Guid
-        Dim dbUow As New SelneRix.Data.UnitOfWorkSelneRix(Uow.AplikaciaData)
+        Dim dbUow As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(Uow.AplikaciaData)
         Try
-            Dim KatalogoveCisloKatalog As SelneRix.Data.tKatalog
-            Dim Karta As SelneRix.Data.tKarta
+            Dim KatalogoveCisloKatalog As ObneDor.EcoSun.Data.tKatalog
+            Dim Karta As ObneDor.EcoSun.Data.tKarta
             KatalogoveCisloKatalog = dbUow.FindObject(Of SelneRix.Data.tKatalog)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? ", "Cislo"), iCislo))
             If KatalogoveCisloKatalog Is Nothing Then
-                KatalogoveCisloKatalog = New SelneRix.Data.tKatalog(dbUow)
+                KatalogoveCisloKatalog = New ObneDor.EcoSun.Data.tKatalog(dbUow)
                 KatalogoveCisloKatalog.Cislo = iCislo
                 KatalogoveCisloKatalog.Nazov = iCislo
                 KatalogoveCisloKatalog.KatalogoveCislo = iCislo
@@ -1112,7 +1112,7 @@ Public Class ImportIneCsvShellFakturaDosla
                 KatalogoveCisloKatalog.MJ = MJ
             End If
 
-            Karta = New SelneRix.Data.tKartaSkladova(dbUow)
+            Karta = New ObneDor.EcoSun.Data.tKartaSkladova(dbUow)
             Karta.Typ = SelneRix.Data.eTypKarty.Nezaradene
             Karta.Katalog = KatalogoveCisloKatalog
             ' The warehouse is reloaded into dbUow because XPO objects cannot be referenced across
@@ -1126,7 +1126,7 @@ Public Class ImportIneCsvShellFakturaDosla
             If Not dbUow Is Nothing Then dbUow.Dispose()
         End Try
 
-        Return Uow.GetObjectByKey(Of SelneRix.Data.tKarta)(GUID)
+        Return Uow.GetObjectByKey(Of ObneDor.EcoSun.Data.tKarta)(GUID)
 
     End Function
 

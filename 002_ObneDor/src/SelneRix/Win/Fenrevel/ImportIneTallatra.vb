@@ -296,7 +296,7 @@ Public Class ImportIneTallatra
         doklad = xcon.FindObject(Of tDokladPE)(CriteriaOperator.Parse($"{NameOf(tDokladPE.VS)}= ? and Organizacia.IdOrganizacie=? ", lVS, xcon.AplikaciaDataSelneRix.Nastavenia.GlobalOasis.TallatraIdOrganizacie))
 
         If doklad Is Nothing Then
-            doklad = New ObneDor.SelneRix.Data.tDokladPE(xcon)
+            doklad = New ObneDor.EcoSun.Data.tDokladPE(xcon)
             doklad.Oid = Guid.NewGuid
             doklad.Organizacia = lorganizacia
 
@@ -357,7 +357,7 @@ Public Class ImportIneTallatra
 
         Dim lsklad As tSklad
         lsklad = xcon.FindObject(Of tSklad)(CriteriaOperator.Parse($"{NameOf(tSklad.Cislo)}= ? ", "00"))
-        Dim karta As ObneDor.SelneRix.Data.tKarta
+        Dim karta As ObneDor.EcoSun.Data.tKarta
 
         Dim lskladcislo As String = ""
         Dim laColSklady As String

@@ -7,18 +7,18 @@ Partial Public Class TlacakFifoWelbenex : Inherits TlacakSelneRix
     Public Overrides Sub PoShowGroup()
         MyBase.PoShowGroup()
 
-        Uow = New ObneDor.SelneRix.Data.UnitOfWorkSelneRix(oAplikaciaWin.AplikaciaData)
+        Uow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
         Uow.WriteLog = False
 
         ' Each list is filled from its own query on the same unit of work.
-        Dim qSklad = New XPQuery(Of ObneDor.SelneRix.Data.tSklad)(Uow)
-        Dim qSkl = New XPQuery(Of ObneDor.SelneRix.Data.tSklad)(Uow)
+        Dim qSklad = New XPQuery(Of ObneDor.EcoSun.Data.tSklad)(Uow)
+        Dim qSkl = New XPQuery(Of ObneDor.EcoSun.Data.tSklad)(Uow)
 
-        Dim q As XPQuery(Of ObneDor.SelneRix.Data.tDokladTyp)
-        Dim qD As XPQuery(Of ObneDor.SelneRix.Data.tDokladTyp)
+        Dim q As XPQuery(Of ObneDor.EcoSun.Data.tDokladTyp)
+        Dim qD As XPQuery(Of ObneDor.EcoSun.Data.tDokladTyp)
 
-        qD = New XPQuery(Of ObneDor.SelneRix.Data.tDokladTyp)(Uow)
-        q = New XPQuery(Of ObneDor.SelneRix.Data.tDokladTyp)(Uow)
+        qD = New XPQuery(Of ObneDor.EcoSun.Data.tDokladTyp)(Uow)
+        q = New XPQuery(Of ObneDor.EcoSun.Data.tDokladTyp)(Uow)
 
         '--------- Checkedboxy pre vyber skladov 
         Dim QSkladyZostavaZas = (From Sklad In qSklad

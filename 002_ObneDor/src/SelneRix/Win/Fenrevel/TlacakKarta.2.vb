@@ -18,7 +18,6 @@ Partial Public Class TlacakKarta
 
 
 #Region "Privatne premenne"
-    Private obdobiaTable As DataTable
 
 #End Region
 

@@ -6,73 +6,19 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class TlacakKarta
     Inherits TlacakSelneRix
 
-    Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BRadioGroupVyberZGridu As ObneDor.Fw.Win.bRadioGroupVyberZGridu
-    Friend WithEvents BLayoutControlItemVyberZGridu As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLookUpEditObdobie As ObneDor.Fw.Win.bLookUpEdit
-    Friend WithEvents LayoutControlItemLookupObdobie As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BEmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BImageComboBoxEditTypPreVykazSpotrebnejDane As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BLayoutControlItemTypPreVykazSpotrebnejDane As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BEmptySpaceItem3 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BCalcEditRok As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BLayoutControlItemRok As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCheckedComboBoxSklady As ObneDor.Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents BLayoutControlSklady As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BDateEditDatumDo As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BDateEditDatumOd As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BCheckEditPouzitOdDoDatumy As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckedComboBoxEditTypPohybu As ObneDor.Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents layTypPohybu As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layPouzitOdDoDatumy As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layDatumOd As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layDatumDo As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BRadioGroupZaznamOPrijmeAVydaji As ObneDor.Fw.Win.bRadioGroup
-    Friend WithEvents layRadioGroupZaznamOPrijmeAVydaji As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BEmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BCheckEditTlacitStraty As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditTlacitCeny As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents layTlacitCeny As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layTlacitStraty As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCheckEditNetlacitKartySNulovymStavom As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents layNetlacitKartySNulovymStavom As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCheckedComboBoxEditTypyVE As ObneDor.Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents layTypyVE As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCheckedComboBoxEditTypyVI As ObneDor.Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents layTypyVI As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCheckedComboBoxEditTypyPE As ObneDor.Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents layTypyPE As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCheckedComboBoxEditTypyPI As ObneDor.Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents layTypyPI As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCalcEditDphEu As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditDphMimoEu As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents layDphMimoEu As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents layDphEU As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BCheckedComboBoxEditTovSkupiny As ObneDor.Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents layTovSkupiny As ObneDor.Fw.Win.bLayoutControlItem
 
-    Private ReadOnly format_ddMMyyyy As String = "dd.MM.yyyy"
 
     ''' uvedene indexi su statique vo vzorovej DB - aplikacia ich vyuziva ako nahradny rozpoznavaci konstatnny pre funkcie v prehladoch
-    Private ReadOnly indexTlacKarietZGriduKariet As Integer = 370
 
-    Private ReadOnly indexTlacKarietZGriduKomponentara As Integer = 400
 
-    Private ReadOnly indexTlacMesacnehoVykazuKSpotrebnejDani As Integer = 420
-    Private ReadOnly indexTlacProvizii As Integer = 430
 
     'BRILETOR
-    Private ReadOnly indexTlacStavuZasobLiehuBRILETOR As Integer = 286
     ''' <summary>
     ''' The four spirits report indexes sit apart from the 370–444 range used above, and must stay
     ''' distinct from all other index values.
     ''' </summary>
-    Private ReadOnly indexTlacSkladovychPrehladovBRILETOR As Integer = 287
-    Private ReadOnly indexTlacZaznamuOPrijmeAVydajiBRILETOR As Integer = 288
-    Private ReadOnly indexTlacObratyStavyALitreAlkoholu As Integer = 289
 
 
-    Private ReadOnly indexTlacKalkulacieJedal As Integer = 444
 
     ''' <summary>
     ''' Assigns neither uPanelGrid, lObjektRadioVybery nor Uow.
@@ -181,7 +127,6 @@ Partial Public Class TlacakKarta
 
 
     Private Property jeVyberZGriduVlastny As Boolean = False
-    Private mesacnyVykazKSpotrebnejDani_param_cigaretyATabakoveVyrobky_zakladnaMjSuKartonyANieKusy As Boolean = True
     Private Sub TlacakKarta_Load(sender As Object, e As EventArgs) Handles Me.Load
 
 

@@ -24,13 +24,7 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class TlacakMzdovyListok
     Inherits TlacakSelneRix
 
-    Friend WithEvents BGridLookUpEditPracovnik As bGridLookUpEdit
-    Friend WithEvents BCalcEditOSC As bCalcEdit
-    Friend WithEvents BCalcEditObdobie As bCalcEdit
-    Friend WithEvents BCalcEditRok As bCalcEdit
-    Friend WithEvents BCheckedComboBoxEditPracovnik As bCheckedComboBoxEdit
 
-    Dim pracovnici As Linq.IOrderedQueryable(Of tOsoba)
 
     Private Function PripravKolekciuNaTlac_MzdoveListkySkenovaneVRealomCase_PoVP(Optional ibaBalenie As Boolean = False) As XPCollectionSunDisplay
         Dim zoznamOidVP = Me.DajNastaveniaTlaceZvoleneVpOid

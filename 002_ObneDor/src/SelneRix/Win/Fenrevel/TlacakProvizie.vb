@@ -118,14 +118,14 @@ Public Class TlacakProvizie
     ''' a vyvolane napr zo spracovania mailov aby file bol naplneny</remarks>
     Public Overrides Function PripravMainKolekciu(ByVal odkial As Integer) As Boolean
         Dim hRet As Boolean = True
-        Dim NastFenrevelG As SelneRix.Data.tNastaveniaOasisGlobal
-        NastFenrevelG = CType(Uow.AplikaciaData, SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.GlobalOasis
+        Dim NastFenrevelG As ObneDor.EcoSun.Data.tNastaveniaOasisGlobal
+        NastFenrevelG = CType(Uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.GlobalOasis
 
         Select Case oTlacakTree.ParentIndex
             Case 1412, 1413, 1414, 1415
                 ' TypCollection is set together with MainCollection so the report receives rows of
                 ' tTlacakProvizie.
-                TypCollection = GetType(SelneRix.Data.tTlacakProvizie)
+                TypCollection = GetType(ObneDor.EcoSun.Data.tTlacakProvizie)
                 MainCollection = DajDataPreProvizie()
 
             Case Else
@@ -138,7 +138,7 @@ Public Class TlacakProvizie
 
     Private Function DajDataPreProvizie() As Fw.Data.XPCollectionSunDisplay
         Dim col As Fw.Data.XPCollectionSunDisplay = New Fw.Data.XPCollectionSunDisplay(Uow,
-                                                                            GetType(SelneRix.Data.tTlacakProvizie),
+                                                                            GetType(ObneDor.EcoSun.Data.tTlacakProvizie),
                                                                             False)
         NaplnData(col)
         Return col
@@ -154,10 +154,10 @@ Public Class TlacakProvizie
         ' A fresh Uow is created each time the group is shown. The lookup below is bound to it, so
         ' the chosen OrgJed comes from the same session as the current-year lines it is compared
         ' with by Is.
-        Uow = New SelneRix.Data.UnitOfWorkSelneRix(oAplikaciaWin.AplikaciaData)
+        Uow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
 
         ' naplnenie combo - uz netreba ale ostane to stereotypne
-        Dim view As Fw.Data.XpViewSun = Fw.Data.DataSpolFun.GetView(Of SelneRix.Data.tOrganizacnaJednotka)(Uow,
+        Dim view As Fw.Data.XpViewSun = Fw.Data.DataSpolFun.GetView(Of ObneDor.EcoSun.Data.tOrganizacnaJednotka)(Uow,
                                                                   Nothing,
                                                                   Nothing)
         Fw.Win.SpolFun.BindXpoLookupView(BLookUpEditOrgJed,
@@ -230,12 +230,12 @@ Public Class TlacakProvizie
         ' Dates are formatted in the current culture's short format.
         NadpisDatumy = "Doklady za obdobie od: " + DatumOd.ToShortDateString() + " do :" + DatumDo.ToShortDateString()
         NadpisDatumyUhrad = "Úhrady za obdobie od: " + DatumUhrOd.ToShortDateString() + " do :" + DatumUhrDo.ToShortDateString()
-        Dim pomColStar As List(Of SelneRix.Data.tPolFS) = Nothing
+        Dim pomColStar As List(Of ObneDor.EcoSun.Data.tPolFS) = Nothing
         Dim pomRokStar As String = Nothing
-        Dim pomColNove As IEnumerable(Of SelneRix.Data.tPolFS)
-        Dim pomColKU As List(Of SelneRix.Data.tPolFS)
-        Dim PomPolStar As SelneRix.Data.tPolFS = Nothing
-        Dim PomProvizia As SelneRix.Data.tTlacakProvizie
+        Dim pomColNove As IEnumerable(Of ObneDor.EcoSun.Data.tPolFS)
+        Dim pomColKU As List(Of ObneDor.EcoSun.Data.tPolFS)
+        Dim PomPolStar As ObneDor.EcoSun.Data.tPolFS = Nothing
+        Dim PomProvizia As ObneDor.EcoSun.Data.tTlacakProvizie
         ' At most one earlier year is added, the one holding DatumOd. In a calendar setup it must
         ' be exactly the year before the application year, so a start date further back adds no
         ' earlier lines.
@@ -260,12 +260,12 @@ Public Class TlacakProvizie
 
             ' A document counts only when its date lies in the invoice range and its last payment
             ' date lies in the payment range. Both ends are inclusive and compared by day.
-            Dim evy = (From d As SelneRix.Data.tDokladVE In uowStary.Query(Of SelneRix.Data.tDokladVE)
+            Dim evy = (From d As ObneDor.EcoSun.Data.tDokladVE In uowStary.Query(Of ObneDor.EcoSun.Data.tDokladVE)
                        Where ((((d.Datum.Date >= DatumOd.Date) And (d.Datum.Date <= DatumDo.Date)) And
                              ((d.Saldo.DatumPoslednejUhrady.Date >= DatumUhrOd.Date) And (d.Saldo.DatumPoslednejUhrady.Date <= DatumUhrDo.Date))))
                        Select d.Oid).ToList
 
-            Dim polozky As IEnumerable(Of SelneRix.Data.tPolFS) = From p As SelneRix.Data.tPolFS In uowStary.Query(Of SelneRix.Data.tPolFS)
+            Dim polozky As IEnumerable(Of ObneDor.EcoSun.Data.tPolFS) = From p As ObneDor.EcoSun.Data.tPolFS In uowStary.Query(Of ObneDor.EcoSun.Data.tPolFS)
                                                                   Where evy.Contains(p.DokladFS.Oid)
             If OrgJed IsNot Nothing Then
                 If UzivajDL = True Then
@@ -282,12 +282,12 @@ Public Class TlacakProvizie
 
         ' rok u 1.1.-31.12.
         ' doklady za obdobie od do
-        Dim evz = (From d As SelneRix.Data.tDokladVE In Uow.Query(Of SelneRix.Data.tDokladVE)
+        Dim evz = (From d As ObneDor.EcoSun.Data.tDokladVE In Uow.Query(Of ObneDor.EcoSun.Data.tDokladVE)
                    Where ((((d.Datum.Date >= DatumOd.Date) And (d.Datum.Date <= DatumDo.Date)) And
                          ((d.Saldo.DatumPoslednejUhrady.Date >= DatumUhrOd.Date) And (d.Saldo.DatumPoslednejUhrady.Date <= DatumUhrDo.Date))))
                    Select d.Oid).ToList
 
-        pomColNove = From p As SelneRix.Data.tPolFS In Uow.Query(Of SelneRix.Data.tPolFS)
+        pomColNove = From p As ObneDor.EcoSun.Data.tPolFS In Uow.Query(Of ObneDor.EcoSun.Data.tPolFS)
                      Where evz.Contains(p.DokladFS.Oid)
         If OrgJed IsNot Nothing Then
             If UzivajDL = True Then
@@ -306,28 +306,28 @@ Public Class TlacakProvizie
 
         ' Previous-year lines go after the current ones and remain owned by uowStary.
         If pomColStar IsNot Nothing Then
-            For Each staraPolozka As SelneRix.Data.tPolFS In pomColStar
+            For Each staraPolozka As ObneDor.EcoSun.Data.tPolFS In pomColStar
                 pomColKU.Add(staraPolozka)
             Next
         End If
 
-        For Each ItemP As SelneRix.Data.tPolFS In pomColKU
-            PomProvizia = New SelneRix.Data.tTlacakProvizie(Uow)
+        For Each ItemP As ObneDor.EcoSun.Data.tPolFS In pomColKU
+            PomProvizia = New ObneDor.EcoSun.Data.tTlacakProvizie(Uow)
             ' Lines read through uowStary belong to another session, while PomProvizia lives in
             ' Uow. Their org unit is therefore re-read by Oid into Uow rather than assigned
             ' directly.
             If ItemP.Uow Is Uow Then
                 If UzivajDL Then
-                    PomProvizia.OrgJed = CType(ItemP.DokladFS, SelneRix.Data.tDokladFenrevelShop).Organizacia.OrganizacnaJednotka
+                    PomProvizia.OrgJed = CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.OrganizacnaJednotka
                 Else
                     ' The unit is taken from whichever of Prevadzka and Organizacia is set. When
                     ' both are set, OrgJed stays unset for this line, while the filter above uses
                     ' the Prevadzka's unit in that case.
-                    If CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka Is Nothing Then
-                        PomProvizia.OrgJed = CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Organizacia.OrganizacnaJednotka
+                    If CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka Is Nothing Then
+                        PomProvizia.OrgJed = CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Organizacia.OrganizacnaJednotka
                     Else
-                        If CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Organizacia Is Nothing Then
-                            PomProvizia.OrgJed = CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka
+                        If CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Organizacia Is Nothing Then
+                            PomProvizia.OrgJed = CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka
                         Else
                             ' tento pripad sa nema vyskatovat - ale co ...
                         End If
@@ -335,20 +335,20 @@ Public Class TlacakProvizie
                 End If
             Else
                 If UzivajDL Then
-                    If CType(ItemP.DokladFS, SelneRix.Data.tDokladFenrevelShop).Organizacia.OrganizacnaJednotka IsNot Nothing Then
-                        PomProvizia.OrgJed = Uow.GetObjectByKey(Of SelneRix.Data.tOrganizacnaJednotka)(CType(ItemP.DokladFS, SelneRix.Data.tDokladFenrevelShop).Organizacia.OrganizacnaJednotka.Oid)
+                    If CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.OrganizacnaJednotka IsNot Nothing Then
+                        PomProvizia.OrgJed = Uow.GetObjectByKey(Of ObneDor.EcoSun.Data.tOrganizacnaJednotka)(CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.OrganizacnaJednotka.Oid)
                     End If
                 Else
-                    If If(CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka Is Nothing, CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Organizacia.OrganizacnaJednotka, CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka) IsNot Nothing Then
-                        PomProvizia.OrgJed = Uow.GetObjectByKey(Of SelneRix.Data.tOrganizacnaJednotka)(If(CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka Is Nothing, CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Organizacia.OrganizacnaJednotka, CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka).Oid)
+                    If If(CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka Is Nothing, CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Organizacia.OrganizacnaJednotka, CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka) IsNot Nothing Then
+                        PomProvizia.OrgJed = Uow.GetObjectByKey(Of ObneDor.EcoSun.Data.tOrganizacnaJednotka)(If(CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka Is Nothing, CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Organizacia.OrganizacnaJednotka, CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka).Oid)
                     End If
                     ' This decides the final value: the Prevadzka's unit when it has one,
                     ' otherwise the organisation's. If neither has a unit, OrgJed stays unset.
-                    If (CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka IsNot Nothing) AndAlso (CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka) IsNot Nothing Then
-                        PomProvizia.OrgJed = Uow.GetObjectByKey(Of SelneRix.Data.tOrganizacnaJednotka)(CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka.Oid)
+                    If (CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka IsNot Nothing) AndAlso (CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka) IsNot Nothing Then
+                        PomProvizia.OrgJed = Uow.GetObjectByKey(Of ObneDor.EcoSun.Data.tOrganizacnaJednotka)(CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka.Oid)
                     Else
-                        If CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Organizacia IsNot Nothing AndAlso CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Organizacia.OrganizacnaJednotka IsNot Nothing Then
-                            PomProvizia.OrgJed = Uow.GetObjectByKey(Of SelneRix.Data.tOrganizacnaJednotka)(CType(ItemP.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Organizacia.OrganizacnaJednotka.Oid)
+                        If CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Organizacia IsNot Nothing AndAlso CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Organizacia.OrganizacnaJednotka IsNot Nothing Then
+                            PomProvizia.OrgJed = Uow.GetObjectByKey(Of ObneDor.EcoSun.Data.tOrganizacnaJednotka)(CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Organizacia.OrganizacnaJednotka.Oid)
                         Else
 
                         End If
@@ -358,16 +358,16 @@ Public Class TlacakProvizie
 
             End If
 
-            PomProvizia.DatumPoslednejUhrady = CType(ItemP.DokladFS, SelneRix.Data.tDoklad).Saldo.DatumPoslednejUhrady
+            PomProvizia.DatumPoslednejUhrady = CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDoklad).Saldo.DatumPoslednejUhrady
             PomProvizia.CisloFaktury = ItemP.DokladFS.CisloFa
             PomProvizia.DatumSplatnosti = ItemP.DokladFS.DatumSplatnosti
-            PomProvizia.OrganizaciaNazov = CType(ItemP.DokladFS, SelneRix.Data.tDokladFenrevelShop).Organizacia.Nazov
+            PomProvizia.OrganizaciaNazov = CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.Nazov
             ' An invoice with no currency is labelled EUR and is therefore measured against price
             ' 4.
-            If CType(ItemP.DokladFS, SelneRix.Data.tDokladFenrevelShop).Mena Is Nothing Then
+            If CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDokladFenrevelShop).Mena Is Nothing Then
                 PomProvizia.MenaCZK = "EUR"
             Else
-                PomProvizia.MenaCZK = CType(ItemP.DokladFS, SelneRix.Data.tDokladFenrevelShop).Mena.KodMeny
+                PomProvizia.MenaCZK = CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDokladFenrevelShop).Mena.KodMeny
             End If
             PomProvizia.Kusy = ItemP.Vydaj
             PomProvizia.Kusy = ItemP.Vydaj_mj
@@ -395,7 +395,7 @@ Public Class TlacakProvizie
                     ' Catalogue price 4 counts once its validity date is on or before the invoice
                     ' date. Before that, CenaBezDph4S is used, falling back to CenaBezDph4 when it
                     ' is zero. Price 5 follows the same rule.
-                    If ItemP.SkladKarta.Katalog.PlatnostCeny4.Date <= CType(ItemP.DokladFS, SelneRix.Data.tDokladFenrevelShop).Datum.Date Then
+                    If ItemP.SkladKarta.Katalog.PlatnostCeny4.Date <= CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.Date Then
                         PomProvizia.Cena4 = ItemP.SkladKarta.Katalog.CenaBezDph4
                     Else
                         PomProvizia.Cena4 = ItemP.SkladKarta.Katalog.CenaBezDph4S
@@ -403,7 +403,7 @@ Public Class TlacakProvizie
                             PomProvizia.Cena4 = ItemP.SkladKarta.Katalog.CenaBezDph4
                         End If
                     End If
-                    If ItemP.SkladKarta.Katalog.PlatnostCeny5.Date <= CType(ItemP.DokladFS, SelneRix.Data.tDokladFenrevelShop).Datum.Date Then
+                    If ItemP.SkladKarta.Katalog.PlatnostCeny5.Date <= CType(ItemP.DokladFS, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.Date Then
                         PomProvizia.Cena5 = ItemP.SkladKarta.Katalog.CenaBezDph5
                     Else
                         PomProvizia.Cena5 = ItemP.SkladKarta.Katalog.CenaBezDph5S

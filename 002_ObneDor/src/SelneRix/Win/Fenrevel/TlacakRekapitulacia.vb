@@ -18,10 +18,7 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class TlacakRekapitulacia
     Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
-    Private queryPolozky As IQueryable(Of tPolFS)
 
-    Friend WithEvents BCheckedComboBoxEditTS As Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents BCheckEditSumarizovatPoTypoch As Fw.Win.bCheckEdit
 
     ''' <summary>
     ''' The first movement of each GroupId is reused and changed in place, and the other movements

@@ -8,11 +8,6 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class TlacakStatistika
     Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
-    Dim lUow As UnitOfWorkSelneRix
-    Friend WithEvents BCheckedComboBoxSklady As Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents laySklady As Fw.Win.bLayoutControlItem
-    Friend WithEvents emptySpace5 As Fw.Win.bEmptySpaceItem
-    Friend WithEvents BCheckedComboBoxTypy As Fw.Win.bCheckedComboBoxEdit
 
     Private Sub ZapniViditelnostANabindujVyberSkladov()
 

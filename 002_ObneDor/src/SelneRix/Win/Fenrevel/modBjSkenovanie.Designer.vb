@@ -21,7 +21,7 @@ Partial Class BjSkenovanieMsgBoxOznam
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.BLayoutControlMain = New ObneDor.Fw.Win.bLayoutControl()
-        Me.ucLKKOK = New ObneDor.SelneRix.Win.Fenrevel.ucBarControlLowLevelKeyboard()
+        Me.ucLKKOK = New ObneDor.EcoSun.Win.ucBarControlLowLevelKeyboard()
         Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.BLayoutControlItemLLKKoniec = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.EmptySpaceItem1 = New DevExpress.XtraLayout.EmptySpaceItem()
@@ -162,7 +162,7 @@ Partial Class BjSkenovanieChyby
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.ucLKKZrusit = New ObneDor.SelneRix.Win.Fenrevel.ucBarControlLowLevelKeyboard()
+        Me.ucLKKZrusit = New ObneDor.EcoSun.Win.ucBarControlLowLevelKeyboard()
         Me.SuspendLayout()
         '
         'ucLKKZrusit

@@ -6,49 +6,7 @@ Imports ObneDor.Fw.Win
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class ShopZasuvkaStav
     Inherits bXtraFormSelneRix
-    Private ReadOnly Uow As UnitOfWorkSelneRix
-    Private ReadOnly Uzavierka As tDennaUzavierka
 
-    Friend WithEvents BLayoutControlMain As ObneDor.Fw.Win.bLayoutControl
-    Friend WithEvents EmptySpaceItemDataTrzbaP As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataHotovostP As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataPlatobneKartyP As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataGastroListkyP As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataPoukazkyP As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataKuponyP As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataTrzbaV As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataHotovostV As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataPlatobneKartyV As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataGastroListkyV As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataPoukazkyV As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataKuponyV As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataTrzbaC As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataHotovostC As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataPlatobneKartyC As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataGastroListkyC As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataPoukazkyC As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataKuponyC As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataVkladVyberV As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataVkladVyberP As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataVkladVyberC As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataCelkomC As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataZasuvkaC As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents SimpleLabelItemDenneData As DevExpress.XtraLayout.SimpleLabelItem
-    Friend WithEvents EmptySpaceItemFiscalPredajeT As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemFiscalVkladyT As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemFiscalVkladyC As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemFiscalPredajeC As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemFiscalVyberyC As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemFiscalVyberyT As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemFiscalUhradyFaC As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemFiscalUhradyFaT As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemFiscalObratC As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemFiscalObratT As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataCentoveVyrovnanieC As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents BLayoutControlItemLenDnesne As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents EmptySpaceItemDataQrKodyP As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataQrKodyV As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents EmptySpaceItemDataQrKodyC As ObneDor.Fw.Win.bEmptySpaceItem
 
     ''' <summary>
     ''' Recomputes every cell on the form. Between the wait dialog calls, the layout updates are

@@ -19,7 +19,6 @@ Namespace EcoSun.Win.Fenrevel
     Partial Public Class uPanelGridKarta
         Inherits uPanelGrid
 
-        Public WithEvents PomObjPreGridSkladoveKarty As OdkladaciObjektKariet
 
         Public Sub VynulujPLU()
 
@@ -367,7 +366,6 @@ Namespace EcoSun.Win.Fenrevel
 
         End Sub
 
-        Private EditFormOriginal As Type
 
         Private Sub ZadajEAN()
 

@@ -13,14 +13,8 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridKarta
     Inherits ObneDor.Fw.Win.uPanelGrid
 
-    Friend WithEvents BarEditItemCenaPopEdit As DevExpress.XtraBars.BarEditItem
-    Friend WithEvents VyberTypuCeny1 As ObneDor.EcoSun.Win.Fenrevel.VyberTypuCeny
-    Friend WithEvents BarButtonItemNovaKartaZKatalogu As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents BarEditItemSklad As DevExpress.XtraBars.BarEditItem
 
 #Region " ======================================================== Public "
-    Private RezimNovejKarty As eRezimNovaKarta
-    Public Charakter As eCharakterKarty
     Public Event ZmenaSkladu As ZmenaSkladuEventHandler
 
     Private Sub uPanelGridPol_BeforeDelete(DeleteObject As XPObjectObneDor, ByRef CancelDelete As Boolean, ByRef HlaskaMazania As List(Of String)) Handles Me.BeforeDelete
@@ -44,7 +38,6 @@ Partial Public Class uPanelGridKarta
 #End Region
 
 #Region " ======================================================== Private "
-    Private _lParametrePreCeny As CenyNaKarte
     ''' <summary>
     ''' URobi v tomto akom poradi: Cize ako na formy
     ''' Nastaví Skl OID
@@ -256,7 +249,6 @@ Partial Public Class uPanelGridKarta
 #End Region
 
 #Region " ======================================================== Public "
-    Private ZobrazitEditFormEAN As Boolean
 
     Private Sub KartyPredEditFormVyberZKatalogu(EditMod As EditMod, SkladList As SkladItem, ByRef nespusti As Boolean)
         Dim oCharakter As eCharakterKarty

@@ -13,12 +13,12 @@ Namespace SelneRix.Win.Fenrevel
         ''' <remarks></remarks>
         Public ReadOnly Property EditDoklad() As ObneDor.EcoSun.Data.tDokladVE
             Get
-                Dim pResult As ObneDor.SelneRix.Data.tDokladVE
+                Dim pResult As ObneDor.EcoSun.Data.tDokladVE
 
                 If Me.IsLinqDatasource Then
-                    pResult = CType(Data.GetFocusedDataObject(Me.GridView), ObneDor.SelneRix.Data.tDokladVE)
+                    pResult = CType(Data.GetFocusedDataObject(Me.GridView), ObneDor.EcoSun.Data.tDokladVE)
                 Else
-                    pResult = CType(GridControl.FocusedView.GetRow(CType(GridControl.FocusedView, DevExpress.XtraGrid.Views.Grid.GridView).FocusedRowHandle), ObneDor.SelneRix.Data.tDokladVE)
+                    pResult = CType(GridControl.FocusedView.GetRow(CType(GridControl.FocusedView, DevExpress.XtraGrid.Views.Grid.GridView).FocusedRowHandle), ObneDor.EcoSun.Data.tDokladVE)
                 End If
                 Return pResult
             End Get
@@ -62,12 +62,12 @@ Namespace SelneRix.Win.Fenrevel
         ''' <returns></returns>
         ''' <remarks></remarks>
         Private Function VratZoznamDokladovDoDavky() As List(Of ObneDor.EcoSun.Data.tDokladVE)
-            Dim pResult As New List(Of ObneDor.SelneRix.Data.tDokladVE)
+            Dim pResult As New List(Of ObneDor.EcoSun.Data.tDokladVE)
 
             ' The cast needs this panel to be hosted on a GridObvofenVyskladnovanie form. The
             ' criteria offer only undispatched documents without a batch, so a document cannot be
             ' pulled from another batch here.
-            Dim pVyber As New ObneDor.Fw.Win.frmVyberZGridu(GetType(ObneDor.SelneRix.Data.tDokladVE), Uow, oAplikaciaWin, CType(FindForm, GridObvofenVyskladnovanie).CriteriaDokladyNevyskladneneBezDavky, Nothing, 0D)
+            Dim pVyber As New ObneDor.Fw.Win.frmVyberZGridu(GetType(ObneDor.EcoSun.Data.tDokladVE), Uow, oAplikaciaWin, CType(FindForm, GridObvofenVyskladnovanie).CriteriaDokladyNevyskladneneBezDavky, Nothing, 0D)
             pVyber.Text = "Výber nevyskladnených dokladov bez dávky"
             pVyber.UPanelGridVyber.BarButtonItemVyber1.Caption = "Vybrať označené"
             ' Row checkboxes let several documents be marked. GetSelectedRows below reads exactly
@@ -86,7 +86,7 @@ Namespace SelneRix.Win.Fenrevel
             End If
 
             For Each RowHandle As Integer In pRowsHandles
-                pResult.Add(CType(pVyber.UPanelGridVyber.GridView.GetRow(RowHandle), ObneDor.SelneRix.Data.tDokladVE))
+                pResult.Add(CType(pVyber.UPanelGridVyber.GridView.GetRow(RowHandle), ObneDor.EcoSun.Data.tDokladVE))
             Next
 
             Return pResult
@@ -99,13 +99,13 @@ Namespace SelneRix.Win.Fenrevel
         ''' <remarks></remarks>
         Private Sub DokladyZapisDavku(ByVal pDavka As Integer)
 
-            Dim pVyberZoznamDoDavky As List(Of ObneDor.SelneRix.Data.tDokladVE) = VratZoznamDokladovDoDavky()
+            Dim pVyberZoznamDoDavky As List(Of ObneDor.EcoSun.Data.tDokladVE) = VratZoznamDokladovDoDavky()
             ' Empty selection returns before any commit, refresh or message.
             If pVyberZoznamDoDavky.Count = 0 Then
                 Return
             End If
 
-            For Each pDoklad As ObneDor.SelneRix.Data.tDokladVE In pVyberZoznamDoDavky
+            For Each pDoklad As ObneDor.EcoSun.Data.tDokladVE In pVyberZoznamDoDavky
                 pDoklad.DavkaVyskladnenie = pDavka
             Next
 
@@ -137,7 +137,7 @@ Namespace SelneRix.Win.Fenrevel
         Private Sub BarButtonItemDavkaNova_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemDavkaNova.ItemClick
             ' New batch number is the largest batch number on any document plus one, e.g. highest
             ' 17 gives 18. Nothing is written if the selection dialog is then cancelled or empty.
-            Dim pNovaDavka As Integer = (From dok As ObneDor.SelneRix.Data.tDokladVE In New DevExpress.Xpo.XPQuery(Of ObneDor.SelneRix.Data.tDokladVE)(Me.Uow) Select dok.DavkaVyskladnenie).Max() + 1
+            Dim pNovaDavka As Integer = (From dok As ObneDor.EcoSun.Data.tDokladVE In New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tDokladVE)(Me.Uow) Select dok.DavkaVyskladnenie).Max() + 1
             DokladyZapisDavku(pNovaDavka)
         End Sub
 
@@ -188,9 +188,9 @@ Namespace SelneRix.Win.Fenrevel
                 Return
             End If
 
-            For Each Doklad As ObneDor.SelneRix.Data.tDokladVE In pVybraneDoklady
+            For Each Doklad As ObneDor.EcoSun.Data.tDokladVE In pVybraneDoklady
                 ' Every chosen document is set to this state, whatever its current state.
-                Doklad.StiahnutyScanStav = CType(ObneDor.SelneRix.Data.tDoklad.eStavStiahnutyScan.NahratyDoCloudu, ObneDor.SelneRix.Data.tDoklad.eStavStiahnutyScan)
+                Doklad.StiahnutyScanStav = CType(ObneDor.SelneRix.Data.tDoklad.eStavStiahnutyScan.NahratyDoCloudu, ObneDor.EcoSun.Data.eStavStiahnutyScan)
             Next
 
             Uow.CommitChanges()

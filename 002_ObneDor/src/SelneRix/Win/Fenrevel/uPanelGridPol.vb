@@ -19,8 +19,6 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridPol
     Inherits ObneDor.Fw.Win.uPanelGrid
 
-    Friend WithEvents BarButtonItemRalvevioExport As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents BarButtonItemRalvevioImport As DevExpress.XtraBars.BarButtonItem
 
     Private Sub BarButtonItemRalvevioExport_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemRalvevioExport.ItemClick
         ' A shortcut can fire ItemClick while the button is hidden, so the export runs only when

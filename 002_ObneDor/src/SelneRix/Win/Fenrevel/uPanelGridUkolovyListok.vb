@@ -40,8 +40,8 @@ Public Class uPanelGridUkolovyListok
             zakladnyFilter = DirectCast(Me.DataSource, XPServerCollectionSourceSun).FixedFilterCriteria
         ElseIf Typ Is GetType(XPCollectionSun) Then
             zakladnyFilter = DirectCast(Me.DataSource, XPCollectionSun).FilterCriteria
-        ElseIf Typ Is GetType(XPCollectionSun(Of Data.tUkolovyListok)) Then
-            zakladnyFilter = TryCast(Me.DataSource, XPCollectionSun(Of Data.tUkolovyListok)).FilterCriteria
+        ElseIf Typ Is GetType(XPCollectionSun(Of ObneDor.EcoSun.Data.tUkolovyListok)) Then
+            zakladnyFilter = TryCast(Me.DataSource, XPCollectionSun(Of ObneDor.EcoSun.Data.tUkolovyListok)).FilterCriteria
         End If
 
         ' Must follow the filter read above, because the helper keeps the base filter it receives

@@ -24,13 +24,8 @@ Partial Public Class uPanelGridVe
     Implements iFiscalSelneRixForm
 
 #Region "Class data"
-    Public FaSkl As eFaSkl
 
-    Private RobimStornoDokladu As Boolean
-    Private RobimStornoDokladuMinRok As Boolean
-    Private EditDokladMinRok As tDokladVE
 
-    Friend WithEvents BarButtonItemDodakCezFiskal As DevExpress.XtraBars.BarButtonItem
 #End Region
 
 #Region "AUTOMaT"
@@ -75,7 +70,6 @@ Partial Public Class uPanelGridVe
 
 #End Region
 
-    Private WithEvents gs As GridSaldo
 
 #Region "Event pre Panel , ktore vyvolaju udalosti z grid-u"
 
@@ -143,8 +137,6 @@ Partial Public Class uPanelGridVe
     End Sub
 #End Region
 
-    Public styleConditionRozvozu As bStyleFormatConditionStatic
-    Public AktualnyDokladRozvozu As String
 
     Public Overrides Sub SetRowStyle()
         MyBase.SetRowStyle()

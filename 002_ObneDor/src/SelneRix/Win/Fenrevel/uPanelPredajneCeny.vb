@@ -6,11 +6,7 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelPredajneCeny
     Inherits ObneDor.Fw.Win.bXtraUserControl
 
-    Public JeSkladNeviazany As Boolean
-    Private lSomKatalog As Boolean
-    Public NastaveniaOasis As ObneDor.EcoSun.Data.tNastaveniaOasisGlobal
     Private ofrmEditDetail As ObneDor.Fw.Win._frmEditDetail
-    Private oEditObjectKatalog As IOasisCeny
 
     Private Sub DajHistoriuCeny(ByVal eCenoveHladiny As ObneDor.EcoSun.Data.eCenoveHladiny)
         Dim lParVyberu As New GridHistoriaCeny.ParamVyberuCeny
@@ -99,7 +95,6 @@ Partial Public Class uPanelPredajneCeny
         End Get
     End Property
 
-    Private uzNastartoval As Boolean
 
     Private Sub BCalcEditPrirazka1_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BCalcEditPrirazka1.Validated, BCalcEditPrirazka2.Validated, BCalcEditPrirazka3.Validated, BCalcEditPrirazka4.Validated, BCalcEditPrirazka5.Validated, BCalcEditPrirazka6.Validated, BCalcEditPrirazka7.Validated, BCalcEditPrirazka8.Validated
         ' Validated edits are ignored until uzNastartoval is set, so nothing is recalculated
