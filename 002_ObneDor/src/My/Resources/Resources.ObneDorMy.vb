@@ -849,6 +849,192 @@ Namespace My.Resources
             End Get
         End Property
 
+        Friend ReadOnly Property asset_info() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.asset_info
+            End Get
+        End Property
+
+        Friend ReadOnly Property asset_ok() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.asset_ok
+            End Get
+        End Property
+
+        Friend ReadOnly Property chartselectdata_16x16() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.chartselectdata_16x16
+            End Get
+        End Property
+
+        Friend ReadOnly Property CiselnikBase() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.CiselnikBase
+            End Get
+        End Property
+
+        Friend ReadOnly Property ColnySadzobnik() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.ColnySadzobnik
+            End Get
+        End Property
+
+        Friend ReadOnly Property cpd() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.cpd
+            End Get
+        End Property
+
+        Friend ReadOnly Property document_check() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.document_check
+            End Get
+        End Property
+
+        Friend ReadOnly Property DruhyDokladov() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.DruhyDokladov
+            End Get
+        End Property
+
+        Friend ReadOnly Property ecr() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.ecr
+            End Get
+        End Property
+
+        Friend ReadOnly Property employees() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.employees
+            End Get
+        End Property
+
+        Friend ReadOnly Property GenerovanieDavky() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.GenerovanieDavky
+            End Get
+        End Property
+
+        Friend ReadOnly Property HS() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.HS
+            End Get
+        End Property
+
+        Friend ReadOnly Property Inventura() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.Inventura
+            End Get
+        End Property
+
+        Friend ReadOnly Property KurzListok() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.KurzListok
+            End Get
+        End Property
+
+        Friend ReadOnly Property Mail_Template() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.Mail_Template
+            End Get
+        End Property
+
+        Friend ReadOnly Property Navigation_Item_Dashboard() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.Navigation_Item_Dashboard
+            End Get
+        End Property
+
+        Friend ReadOnly Property objednavky() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.objednavky
+            End Get
+        End Property
+
+        Friend ReadOnly Property pdf() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.pdf
+            End Get
+        End Property
+
+        Friend ReadOnly Property pdfd() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.pdfd
+            End Get
+        End Property
+
+        Friend ReadOnly Property pdfv() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.pdfv
+            End Get
+        End Property
+
+        Friend ReadOnly Property pedl() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.pedl
+            End Get
+        End Property
+
+        Friend ReadOnly Property pfd() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.pfd
+            End Get
+        End Property
+
+        Friend ReadOnly Property pfv() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.pfv
+            End Get
+        End Property
+
+        Friend ReadOnly Property polzoznam() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.polzoznam
+            End Get
+        End Property
+
+        Friend ReadOnly Property Predkontacie() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.Predkontacie
+            End Get
+        End Property
+
+        Friend ReadOnly Property reklamacia() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.reklamacia
+            End Get
+        End Property
+
+        Friend ReadOnly Property saldokonto() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.saldokonto
+            End Get
+        End Property
+
+        Friend ReadOnly Property skladmenu() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.skladmenu
+            End Get
+        End Property
+
+        Friend ReadOnly Property SkladPohyb() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.SkladPohyb
+            End Get
+        End Property
+
+        Friend ReadOnly Property zapocet1() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.zapocet1
+            End Get
+        End Property
+
+        Friend ReadOnly Property zapocet2() As Global.System.Drawing.Bitmap
+            Get
+                Return Global.ObneDor.EcoSun.Win.Fenrevel.My.Resources.Resources.zapocet2
+            End Get
+        End Property
+
     End Module
 
 End Namespace

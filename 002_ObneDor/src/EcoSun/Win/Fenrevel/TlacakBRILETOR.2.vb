@@ -5,6 +5,7 @@ Imports ObneDor.EcoSun
 Imports ObneDor.EcoSun.Data
 Imports System.Windows.Forms
 Imports DevExpress.XtraEditors
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class TlacakBRILETOR

@@ -13,6 +13,7 @@ Imports DevExpress.Xpo
 Imports ObneDor.EcoSun.Data.Fenrevel.TransportnaReport
 Imports ObneDor.EcoSun.Data.Spolocne.DatabazovePohlady
 Imports ObneDor.EcoSun.Win.Pu
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Partial Class uPanelGridKartaPohyby

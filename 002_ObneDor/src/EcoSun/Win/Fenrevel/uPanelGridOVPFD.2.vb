@@ -14,6 +14,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 Imports System.ComponentModel
 Imports System.Windows.Forms
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
     Partial Public Class uPanelGridOVPFD

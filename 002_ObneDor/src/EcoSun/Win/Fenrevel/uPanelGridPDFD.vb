@@ -11,6 +11,7 @@ Imports ObneDor.Fw.Win.Win
 Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Base
 Imports DevExpress.Utils
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Public Class uPanelGridPDFD

@@ -10,6 +10,7 @@ Imports DevExpress.Data
 Imports DevExpress.Data.Filtering
 Imports ObneDor.Fw.Data
 Imports System.Windows.Forms
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Public Class uPanelGridPDFV

@@ -8,6 +8,7 @@ Imports System.ComponentModel
 Imports ObneDor.EcoSun.Data
 Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraBars
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 
 Namespace EcoSun.Win.Fenrevel

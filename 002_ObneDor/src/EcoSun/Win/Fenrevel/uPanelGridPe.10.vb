@@ -14,6 +14,7 @@ Imports ObneDor.NmvsApiClient
 Imports System.IO.Compression
 Imports DevExpress.XtraGrid.Columns
 Imports ObneDor.EcoSun.Data.Fenrevel
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridPe

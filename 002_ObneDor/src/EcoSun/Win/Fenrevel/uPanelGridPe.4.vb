@@ -15,6 +15,7 @@ Imports DevExpress.XtraBars.Docking
 Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraRichEdit.Commands.IndentAndSpacing
 Imports Newtonsoft.Json.Linq
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 

@@ -8,6 +8,7 @@ Imports DevExpress.XtraSpreadsheet
 Imports System.Xml.Serialization
 Imports System.IO
 Imports DevExpress.Xpo
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 
 Namespace EcoSun.Win.Fenrevel

@@ -13,6 +13,7 @@ Imports System.Xml.Serialization
 Imports picking.Models
 Imports System.Text
 Imports ObneDor.NmvsApiClient
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 
 Namespace EcoSun.Win.Fenrevel

@@ -16,6 +16,7 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.EcoSun.Win.FormCommon
 Imports ObneDor.EcoSun.Data
 Imports ObneDor.Fw
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 
 Namespace EcoSun.Win.Fenrevel

@@ -11,6 +11,7 @@ Imports ObneDor.EcoSun.Win.Fenrevel
 Imports ObneDor.Fw.Win
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridVe

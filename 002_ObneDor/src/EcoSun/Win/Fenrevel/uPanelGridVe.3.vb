@@ -9,6 +9,7 @@ Imports ObneDor.Fw.Win.XtraGridBase
 Imports DevExpress.XtraEditors.Repository
 
 Imports ObneDor.EcoSun.Win
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 
 Namespace EcoSun.Win.Fenrevel

@@ -4,6 +4,7 @@ Imports ObneDor.Fw.Win
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Base
 Imports ObneDor.EcoSun.Data
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridVe

@@ -9,6 +9,7 @@ Imports ObneDor.EcoSun.Data.Fenrevel
 Imports ObneDor.EcoSun.Win.Fenrevel
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Public Class uPanelGridWebObchod

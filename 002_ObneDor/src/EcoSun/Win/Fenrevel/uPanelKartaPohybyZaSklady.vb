@@ -15,6 +15,7 @@ Imports ObneDor.EcoSun.Data.Fenrevel
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Public Class uPanelKartaPohybyZaSklady

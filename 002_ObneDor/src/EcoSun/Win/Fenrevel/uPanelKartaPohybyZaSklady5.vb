@@ -11,6 +11,7 @@ Imports DevExpress.XtraBars
 Imports ObneDor.Fw.Win
 Imports DevExpress.Data.Filtering
 Imports ObneDor.EcoSun.Data.Fenrevel
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Public Class uPanelKartaPohybyZaSklady5

@@ -12,6 +12,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.XtraGrid.Views.Base
 Imports ObneDor.EcoSun.Data.Interfaces
 Imports DevExpress.Utils
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Public Class uPanelKartaPohybyZaSkladyOBJaCPCD

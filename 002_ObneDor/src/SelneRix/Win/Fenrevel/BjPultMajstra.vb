@@ -94,7 +94,7 @@ Public Class BjPultMajstra
 
         Me.BGridViewData.OptionsBehavior.Editable = True
         Me.BGridViewData.OptionsView.ColumnAutoWidth = True
-        Me.KrabicovyRezim = ObneDor.SelneRix.Data.TorteVanVypocet.Zapnuty(Me.ADE)
+        Me.KrabicovyRezim = ObneDor.EcoSun.Data.TorteVanVypocet.Zapnuty(Me.ADE)
         If Me.KrabicovyRezim Then Me.KrabicovyGridInicializacia()
         Me.PanelGridPlany = New uPanelGrid
         Me.UPanelGridbjVysledkyPlanu.PultMajstra = True

@@ -70,7 +70,7 @@ Public Class EditCennikPolozka
         LocalBc = Convert.ToDecimal(Me.BCalcEditCenaBezDPH.EditValue)
         ' The price with VAT is read back from LocalDPH, rounded to whole crowns with the
         ' catalogue's VAT rate.
-        ObneDor.SelneRix.Data.PrepoctyOasis.VypocitajCenyZdola(LocalBc, LocalDPH, CType(Me.EditObject, tCennikPolozka).Katalog.DphSadzba, CType(Me.EditObject, tCennikPolozka).Cennik.Charakter, Fw.Data.eZaokruhlenie.doKoruny, False)
+        ObneDor.EcoSun.Data.PrepoctyOasis.VypocitajCenyZdola(LocalBc, LocalDPH, CType(Me.EditObject, tCennikPolozka).Katalog.DphSadzba, CType(Me.EditObject, tCennikPolozka).Cennik.Charakter, Fw.Data.eZaokruhlenie.doKoruny, False)
         Me.BCalcEditCenaDPH.EditValue = LocalDPH.ToString()
     End Sub
 
@@ -80,7 +80,7 @@ Public Class EditCennikPolozka
 
         LocalDPH = Convert.ToDecimal(Me.BCalcEditCenaDPH.EditValue)
         ' LocalBc starts at 0; the price without VAT is read back from it.
-        ObneDor.SelneRix.Data.PrepoctyOasis.VypocitajCenyZhora(LocalBc, LocalDPH, CType(Me.EditObject, tCennikPolozka).Katalog.DphSadzba, CType(Me.EditObject, tCennikPolozka).Cennik.Charakter, Fw.Data.eZaokruhlenie.doKoruny, False)
+        ObneDor.EcoSun.Data.PrepoctyOasis.VypocitajCenyZhora(LocalBc, LocalDPH, CType(Me.EditObject, tCennikPolozka).Katalog.DphSadzba, CType(Me.EditObject, tCennikPolozka).Cennik.Charakter, Fw.Data.eZaokruhlenie.doKoruny, False)
         Me.BCalcEditCenaBezDPH.EditValue = LocalBc.ToString()
 
     End Sub

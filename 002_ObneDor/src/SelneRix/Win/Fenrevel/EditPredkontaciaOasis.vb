@@ -62,27 +62,27 @@ Partial Public Class EditPredkontaciaOasis
   Public Sub DajMainKolekciu(lTypColl As eTypCollection, ByRef xplCollMain As XPCollectionSun)
     If lTypColl = eTypCollection.UcetSymbol Then
       If xplCollMain Is Nothing Then
-        xplCollMain = New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tPredkontUcet))
+        xplCollMain = New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tPredkontUcet))
         zosortuj(xplCollMain, "Kod")
       End If
     ElseIf lTypColl = eTypCollection.Ucet Then
       If xplCollMain Is Nothing Then
-        xplCollMain = New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tUcetAnalytika), DataSpolfunSelneRix.DajCriteriaAnalytUcet)
+        xplCollMain = New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tUcetAnalytika), DataSpolfunSelneRix.DajCriteriaAnalytUcet)
         zosortuj(xplCollMain, "Ucet")
       End If
     ElseIf lTypColl = eTypCollection.HsSymbol Then
       If xplCollMain Is Nothing Then
-        xplCollMain = New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tPredkontHs))
+        xplCollMain = New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tPredkontHs))
         zosortuj(xplCollMain, "Kod")
       End If
     ElseIf lTypColl = eTypCollection.Hs Then
       If xplCollMain Is Nothing Then
-        xplCollMain = New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tHS))
+        xplCollMain = New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tHS))
         zosortuj(xplCollMain, "Cislo")
       End If
     ElseIf lTypColl = eTypCollection.TypPoh Then
       If xplCollMain Is Nothing Then
-        xplCollMain = New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tDokladTyp))
+        xplCollMain = New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tDokladTyp))
         zosortuj(xplCollMain, "Kod")
         Dim p1 As String = String.Format("{0}.{1}", "TypPohybu", "Tpoh")
 
@@ -94,7 +94,7 @@ Partial Public Class EditPredkontaciaOasis
     ElseIf lTypColl = eTypCollection.DruhUctDokl Then
       If xplCollMain Is Nothing Then
         ' This collection gets no sorting.
-        xplCollMain = New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.SelneRix.Data.tDruhUctDokladu))
+        xplCollMain = New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tDruhUctDokladu))
       End If
     End If
   End Sub
@@ -106,7 +106,7 @@ Partial Public Class EditPredkontaciaOasis
   ''' are created in it.
   ''' </summary>
   Private Function DajPomCollUcov(leEditTypCollection As eEditTypCollUctov) As Fw.Data.XPCollectionSun
-    If Me.POmocnyUow Is Nothing Then Me.POmocnyUow = New ObneDor.SelneRix.Data.UnitOfWorkSelneRix(Me.AplikaciaData)
+    If Me.POmocnyUow Is Nothing Then Me.POmocnyUow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(Me.AplikaciaData)
     Dim xplCollHs As XPCollectionSun = Nothing
     ' Each list kind is built once and cached for the life of the form.
     If Me.ZoznamCollUctov.ContainsKey(leEditTypCollection) = False Then
@@ -127,8 +127,8 @@ Partial Public Class EditPredkontaciaOasis
   Private Function NaplnKolekciuTypov() As XPCollectionSun
     Dim CollHP As XPCollectionSun = Nothing
 
-    If Me.POmocnyUow Is Nothing Then Me.POmocnyUow = New ObneDor.SelneRix.Data.UnitOfWorkSelneRix(Me.AplikaciaData)
-    CollHP = New XPCollectionSun(Me.POmocnyUow, GetType(ObneDor.SelneRix.Data.tPredkontMix))
+    If Me.POmocnyUow Is Nothing Then Me.POmocnyUow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(Me.AplikaciaData)
+    CollHP = New XPCollectionSun(Me.POmocnyUow, GetType(ObneDor.EcoSun.Data.tPredkontMix))
     Dim ptempdict As New Dictionary(Of String, String)
     Dim ptypkod As String
     ParentPomColl = DajParentKolekciu(eTypCollection.TypPoh)
@@ -178,7 +178,7 @@ Partial Public Class EditPredkontaciaOasis
 
   Private Sub NaplnKolekciuUctov(leEditTypCollection As eEditTypCollUctov, ByRef lpKlekcia As XPCollectionSun)
 
-    lpKlekcia = New XPCollectionSun(Me.POmocnyUow, GetType(ObneDor.SelneRix.Data.tPredkontMix))
+    lpKlekcia = New XPCollectionSun(Me.POmocnyUow, GetType(ObneDor.EcoSun.Data.tPredkontMix))
     SpojKolekcieUcet(leEditTypCollection, lpKlekcia)
 
   End Sub
@@ -239,8 +239,8 @@ Partial Public Class EditPredkontaciaOasis
 #Region "Funkcie HS"
 
   Private Function DajPomCollHS(leEditTypCollection As eEditTypCollHS) As Fw.Data.XPCollectionSun
-    If Me.POmocnyUow Is Nothing Then Me.POmocnyUow = New ObneDor.SelneRix.Data.UnitOfWorkSelneRix(Me.AplikaciaData)
-    Dim xplCollHs As XPCollectionSun = New XPCollectionSun(Me.POmocnyUow, GetType(ObneDor.SelneRix.Data.tPredkontMix))
+    If Me.POmocnyUow Is Nothing Then Me.POmocnyUow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(Me.AplikaciaData)
+    Dim xplCollHs As XPCollectionSun = New XPCollectionSun(Me.POmocnyUow, GetType(ObneDor.EcoSun.Data.tPredkontMix))
     If Me.ZoznamCollHS.ContainsKey(leEditTypCollection) = False Then
       NaplnKolekciuHS(leEditTypCollection, xplCollHs)
       Me.ZoznamCollHS.Add(leEditTypCollection, xplCollHs)
@@ -253,7 +253,7 @@ Partial Public Class EditPredkontaciaOasis
 
   Private Sub NaplnKolekciuHS(leEditTypCollection As eEditTypCollHS, ByRef lpKlekcia As XPCollectionSun)
 
-    lpKlekcia = New XPCollectionSun(Me.POmocnyUow, GetType(ObneDor.SelneRix.Data.tPredkontMix))
+    lpKlekcia = New XPCollectionSun(Me.POmocnyUow, GetType(ObneDor.EcoSun.Data.tPredkontMix))
     SpojKolekcieHS(leEditTypCollection, lpKlekcia)
 
   End Sub

@@ -248,7 +248,7 @@ Public Class ExportToXmlPohoda
                         lXml.PrefixElementHodnotaText("inv", "typ:ids", String.Empty, "3")
 
                     Case Else
-                        If CType(uow.AplikaciaData, Data.AplikaciaDataSelnerix).SpolocneAppData.Dalberel Then
+                        If CType(uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).SpolocneAppData.Dalberel Then
                             If riadok.Dobropis Then
                                 lXml.PrefixElementHodnotaText("inv", "typ:ids", String.Empty, "1")
                             Else
@@ -697,23 +697,23 @@ Public Class ExportToXmlPohoda
         lXml.StartPrefixElementText("inv", "inv:paymentType", String.Empty)
         If VePePohoda = "VE" Then
             Select Case CType(riadokPayment, ObneDor.EcoSun.Data.tDokladVE).FormaUhrady
-                Case Data.eFormaUhrady.Koncept
+                Case ObneDor.EcoSun.Data.eFormaUhrady.Koncept
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "draft")
-                Case Data.eFormaUhrady.Hotovost
+                Case ObneDor.EcoSun.Data.eFormaUhrady.Hotovost
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "cash")
-                Case Data.eFormaUhrady.Dobierka
+                Case ObneDor.EcoSun.Data.eFormaUhrady.Dobierka
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "delivery")
-                Case Data.eFormaUhrady.Inkaso
+                Case ObneDor.EcoSun.Data.eFormaUhrady.Inkaso
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "encashment")
-                Case Data.eFormaUhrady.Zapoctom
+                Case ObneDor.EcoSun.Data.eFormaUhrady.Zapoctom
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "compensation")
                 ' In this path Postova_poukazka is written as "delivery", the same value as
                 ' Dobierka; invoicePayment writes "postal" for it.
-                Case Data.eFormaUhrady.Postova_poukazka
+                Case ObneDor.EcoSun.Data.eFormaUhrady.Postova_poukazka
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "delivery")
-                Case Data.eFormaUhrady.vFakture
+                Case ObneDor.EcoSun.Data.eFormaUhrady.vFakture
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "advance")
-                Case Data.eFormaUhrady.Kartou
+                Case ObneDor.EcoSun.Data.eFormaUhrady.Kartou
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "creditcard")
 
 
@@ -801,13 +801,13 @@ Public Class ExportToXmlPohoda
                     lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "none")
                 Else
                     Select Case polozkaFa.DphSadzba.TypDph
-                        Case Data.eDphTyp.Neistotne
+                        Case ObneDor.EcoSun.Data.eDphTyp.Neistotne
                             lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, "0")
                             lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "none")
                             '<inv:payVAT>false</inv:payVAT>
                             ' <inv:rateVAT>none</inv:rateVAT> <!-- Nezakladna sadzba -->
-                        Case Data.eDphTyp.Znizena
-                            If polozkaFa.DphSadzba.Uroven = Data.eDphUroven.DruhaZnizena Then
+                        Case ObneDor.EcoSun.Data.eDphTyp.Znizena
+                            If polozkaFa.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.DruhaZnizena Then
                                 lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, polozkaFa.DphSadzba.Percento.ToString("00"))
                                 lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "third")
                                 '<inv:percentVAT>33.33</inv:percentVAT> <!--druha znizena sadzba-->
@@ -816,7 +816,7 @@ Public Class ExportToXmlPohoda
                                 lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, polozkaFa.DphSadzba.Percento.ToString("00"))
                                 lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "low")
                             End If
-                        Case Data.eDphTyp.Zakladna
+                        Case ObneDor.EcoSun.Data.eDphTyp.Zakladna
                             lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, polozkaFa.DphSadzba.Percento.ToString("00"))
                             lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "high")
                             '<inv:percentVAT>25.00</inv:percentVAT> <!-- zakladna sadzba -->
@@ -836,13 +836,13 @@ Public Class ExportToXmlPohoda
                         lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "none")
                     Else
                         Select Case polozkaFa.DphSadzba.TypDph
-                            Case Data.eDphTyp.Neistotne
+                            Case ObneDor.EcoSun.Data.eDphTyp.Neistotne
                                 lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, "0")
                                 lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "none")
                                 '<inv:payVAT>false</inv:payVAT>
                                 ' <inv:rateVAT>none</inv:rateVAT> <!-- Nezakladna sadzba -->
-                            Case Data.eDphTyp.Znizena
-                                If polozkaFa.DphSadzba.Uroven = Data.eDphUroven.DruhaZnizena Then
+                            Case ObneDor.EcoSun.Data.eDphTyp.Znizena
+                                If polozkaFa.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.DruhaZnizena Then
                                     lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, polozkaFa.DphSadzba.Percento.ToString("00"))
                                     lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "third")
                                     '<inv:percentVAT>33.33</inv:percentVAT> <!--druha znizena sadzba-->
@@ -851,7 +851,7 @@ Public Class ExportToXmlPohoda
                                     lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, polozkaFa.DphSadzba.Percento.ToString("00"))
                                     lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "low")
                                 End If
-                            Case Data.eDphTyp.Zakladna
+                            Case ObneDor.EcoSun.Data.eDphTyp.Zakladna
                                 lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, polozkaFa.DphSadzba.Percento.ToString("00"))
                                 lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "high")
                                 '<inv:percentVAT>25.00</inv:percentVAT> <!-- zakladna sadzba -->
@@ -877,7 +877,7 @@ Public Class ExportToXmlPohoda
                     lXml.PrefixElementHodnotaText("inv", "typ:priceVAT", String.Empty, "0")
                     lXml.PrefixElementHodnotaText("inv", "typ:priceSum", String.Empty, polozkaFa.SpoluBezDPH.ToStringInvariant(3, 3))
                 Else
-                    If polozkaFa.DphSadzba.TypDph = Data.eDphTyp.Neistotne Then
+                    If polozkaFa.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
 
                         lXml.PrefixElementHodnotaText("inv", "typ:priceVAT", String.Empty, "0")
                         lXml.PrefixElementHodnotaText("inv", "typ:priceSum", String.Empty, polozkaFa.SpoluBezDPH.ToStringInvariant(3, 3))
@@ -898,7 +898,7 @@ Public Class ExportToXmlPohoda
                         lXml.PrefixElementHodnotaText("inv", "typ:priceVAT", String.Empty, "0")
                         lXml.PrefixElementHodnotaText("inv", "typ:priceSum", String.Empty, polozkaFa.SpoluBezDPH.ToStringInvariant(3, 3))
                     Else
-                        If polozkaFa.DphSadzba.TypDph = Data.eDphTyp.Neistotne Then
+                        If polozkaFa.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
 
                             lXml.PrefixElementHodnotaText("inv", "typ:priceVAT", String.Empty, "0")
                             lXml.PrefixElementHodnotaText("inv", "typ:priceSum", String.Empty, polozkaFa.SpoluBezDPH.ToStringInvariant(3, 3))
@@ -948,7 +948,7 @@ Public Class ExportToXmlPohoda
                         End If
 
                     Else
-                        If polozkaFa.DphSadzba.TypDph = Data.eDphTyp.Neistotne Then
+                        If polozkaFa.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
                             If polozkaFa.CmCenaDph <> 0 Then
                                 lXml.PrefixElementHodnotaText("inv", "typ:priceVAT", String.Empty, "0")
                             Else
@@ -1004,7 +1004,7 @@ Public Class ExportToXmlPohoda
                             End If
 
                         Else
-                            If polozkaFa.DphSadzba.TypDph = Data.eDphTyp.Neistotne Then
+                            If polozkaFa.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
                                 If polozkaFa.CmCenaDph <> 0 Then
                                     lXml.PrefixElementHodnotaText("inv", "typ:priceVAT", String.Empty, "0")
                                 Else
@@ -1618,21 +1618,21 @@ Public Class ExportToXmlPohoda
         If VePePohoda = "VE" Then
             lXml.AddElementByParentIndex("_inv_invoiceHeader", "_inv_paymentType", pocetKodov)
             Select Case CType(riadokPayment, ObneDor.EcoSun.Data.tDokladVE).FormaUhrady
-                Case Data.eFormaUhrady.Koncept
+                Case ObneDor.EcoSun.Data.eFormaUhrady.Koncept
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "draft")
-                Case Data.eFormaUhrady.Hotovost
+                Case ObneDor.EcoSun.Data.eFormaUhrady.Hotovost
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "cash")
-                Case Data.eFormaUhrady.Dobierka
+                Case ObneDor.EcoSun.Data.eFormaUhrady.Dobierka
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "delivery")
-                Case Data.eFormaUhrady.Inkaso
+                Case ObneDor.EcoSun.Data.eFormaUhrady.Inkaso
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "encashment")
-                Case Data.eFormaUhrady.Zapoctom
+                Case ObneDor.EcoSun.Data.eFormaUhrady.Zapoctom
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "compensation")
-                Case Data.eFormaUhrady.Postova_poukazka
+                Case ObneDor.EcoSun.Data.eFormaUhrady.Postova_poukazka
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "postal")
-                Case Data.eFormaUhrady.vFakture
+                Case ObneDor.EcoSun.Data.eFormaUhrady.vFakture
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "advance")
-                Case Data.eFormaUhrady.Kartou
+                Case ObneDor.EcoSun.Data.eFormaUhrady.Kartou
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "creditcard")
                 Case Else
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "draft")
@@ -1718,18 +1718,18 @@ Public Class ExportToXmlPohoda
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "none")
                 Else
                     Select Case polozka.DphSadzba.TypDph
-                        Case Data.eDphTyp.Neistotne
+                        Case ObneDor.EcoSun.Data.eDphTyp.Neistotne
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", "0")
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "none")
-                        Case Data.eDphTyp.Znizena
-                            If polozka.DphSadzba.Uroven = Data.eDphUroven.DruhaZnizena Then
+                        Case ObneDor.EcoSun.Data.eDphTyp.Znizena
+                            If polozka.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.DruhaZnizena Then
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", polozka.DphSadzba.Percento.ToString("00"))
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "third")
                             Else
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", polozka.DphSadzba.Percento.ToString("00"))
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "low")
                             End If
-                        Case Data.eDphTyp.Zakladna
+                        Case ObneDor.EcoSun.Data.eDphTyp.Zakladna
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", polozka.DphSadzba.Percento.ToString("00"))
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "high")
                     End Select
@@ -1744,18 +1744,18 @@ Public Class ExportToXmlPohoda
                         lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "none")
                     Else
                         Select Case polozka.DphSadzba.TypDph
-                            Case Data.eDphTyp.Neistotne
+                            Case ObneDor.EcoSun.Data.eDphTyp.Neistotne
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", "0")
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "none")
-                            Case Data.eDphTyp.Znizena
-                                If polozka.DphSadzba.Uroven = Data.eDphUroven.DruhaZnizena Then
+                            Case ObneDor.EcoSun.Data.eDphTyp.Znizena
+                                If polozka.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.DruhaZnizena Then
                                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", polozka.DphSadzba.Percento.ToString("00"))
                                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "third")
                                 Else
                                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", polozka.DphSadzba.Percento.ToString("00"))
                                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "low")
                                 End If
-                            Case Data.eDphTyp.Zakladna
+                            Case ObneDor.EcoSun.Data.eDphTyp.Zakladna
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", polozka.DphSadzba.Percento.ToString("00"))
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "high")
                         End Select
@@ -1773,7 +1773,7 @@ Public Class ExportToXmlPohoda
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceVAT", "0")
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceSum", polozka.SpoluBezDPH.ToStringInvariant(3, 3))
                 Else
-                    If polozka.DphSadzba.TypDph = Data.eDphTyp.Neistotne Then
+                    If polozka.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
                         lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceVAT", "0")
                         lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceSum", polozka.SpoluBezDPH.ToStringInvariant(3, 3))
                     Else
@@ -1792,7 +1792,7 @@ Public Class ExportToXmlPohoda
                         lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceVAT", "0")
                         lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceSum", polozka.SpoluBezDPH.ToStringInvariant(3, 3))
                     Else
-                        If polozka.DphSadzba.TypDph = Data.eDphTyp.Neistotne Then
+                        If polozka.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceVAT", "0")
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceSum", polozka.SpoluBezDPH.ToStringInvariant(3, 3))
                         Else
@@ -1833,7 +1833,7 @@ Public Class ExportToXmlPohoda
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_foreignCurrency", "_inv_foreignCurrency", indexPolozky, riadok, "_typ_priceSum", polozka.SpoluBezDPH.ToStringInvariant(3, 3))
                         End If
                     Else
-                        If polozka.DphSadzba.TypDph = Data.eDphTyp.Neistotne Then
+                        If polozka.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
                             If polozka.CmCenaDph <> 0 Then
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_foreignCurrency", "_inv_foreignCurrency", indexPolozky, riadok, "_typ_priceVAT", "0")
                             Else
@@ -1882,7 +1882,7 @@ Public Class ExportToXmlPohoda
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_foreignCurrency", "_inv_foreignCurrency", indexPolozky, riadok, "_typ_priceSum", polozka.SpoluBezDPH.ToStringInvariant(3, 3))
                             End If
                         Else
-                            If polozka.DphSadzba.TypDph = Data.eDphTyp.Neistotne Then
+                            If polozka.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
                                 If polozka.CmCenaDph <> 0 Then
                                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_foreignCurrency", "_inv_foreignCurrency", indexPolozky, riadok, "_typ_priceVAT", "0")
                                 Else

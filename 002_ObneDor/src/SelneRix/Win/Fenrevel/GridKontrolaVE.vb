@@ -111,7 +111,7 @@ Public Class GridKontrolaVE
     Private Shared Sub VyradDokladZoSkladu(ByRef ldoklad As ObneDor.EcoSun.Data.tDokladVE)
         ldoklad.ZaradDoSkladu()
         ldoklad.Kategoria4 = Nothing
-        ldoklad.EmailExp1 = ObneDor.SelneRix.Data.eEmailExp1.Odoslat
+        ldoklad.EmailExp1 = ObneDor.EcoSun.Data.eEmailExp1.Odoslat
     End Sub
 
     Public Async Function NastavFocus(Optional ByVal PridajMnozstvo As Boolean = False) As Task(Of Boolean)
@@ -217,7 +217,7 @@ Public Class GridKontrolaVE
         If OidDoklad = Guid.Empty OrElse oAplikaciaWin?.AplikaciaData Is Nothing Then Return False
         Dim ade As ObneDor.EcoSun.Data.AplikaciaDataEcosun = CType(oAplikaciaWin.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun)
         Using dUow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(ade)
-            Dim ldoklad = dUow.FindObject(Of Data.tDokladVE)(CriteriaOperator.Parse("Oid=?", OidDoklad))
+            Dim ldoklad = dUow.FindObject(Of ObneDor.EcoSun.Data.tDokladVE)(CriteriaOperator.Parse("Oid=?", OidDoklad))
             If ldoklad Is Nothing Then Return False
             If ldoklad.ObjednanaPreprava Then
                 Info.Oznam($"Doklad {ldoklad.Cislo} priradený k objednávke {ldoklad.CisloExternejOBJ} už má objednanú prepravu.")
@@ -245,7 +245,7 @@ Public Class GridKontrolaVE
                     Dim prepravca = ldoklad.Doprava.Prepravca
                     ' Neurceny and Slovenska_posta cannot be ordered from here; only a message is
                     ' shown.
-                    If {ObneDor.SelneRix.Data.ePrepravca.Neurceny, ObneDor.SelneRix.Data.ePrepravca.Slovenska_posta}.Contains(prepravca) Then
+                    If {ObneDor.EcoSun.Data.ePrepravca.Neurceny, ObneDor.EcoSun.Data.ePrepravca.Slovenska_posta}.Contains(prepravca) Then
                         Info.Oznam($"Vybraná doprava ""{ldoklad.Doprava.Nazov}"" má nastavený nepodporovaný typ prepravy: ""{prepravca}""",
                                    $"Číslo externej obj: {ldoklad.CisloExternejOBJ}")
                     Else
@@ -255,10 +255,10 @@ Public Class GridKontrolaVE
                                        $"Priebeh spracovania:", True, Integer.MinValue, Integer.MaxValue)
                         List.Add(ldoklad)
                         Select Case prepravca
-                            Case ObneDor.SelneRix.Data.ePrepravca.DPD_SDS
+                            Case ObneDor.EcoSun.Data.ePrepravca.DPD_SDS
                                 Await SDS(List, ade, dUow)
 
-                            Case ObneDor.SelneRix.Data.ePrepravca.GLS
+                            Case ObneDor.EcoSun.Data.ePrepravca.GLS
                                 ' Without a GLS Connect path only a warning is listed and no label
                                 ' is printed.
                                 If dUow.AplikaciaDataSelneRix.Nastavenia.GlobalOasis.GLSConnectExe.IsEmpty Then
@@ -275,18 +275,18 @@ Public Class GridKontrolaVE
                                     End If
                                 End If
 
-                            Case ObneDor.SelneRix.Data.ePrepravca._123kuriercz
+                            Case ObneDor.EcoSun.Data.ePrepravca._123kuriercz
                                 Dim OZ As New Generovanie123kurier(ade, List, False)
                                 OZ.Generovat()
 
-                            Case ObneDor.SelneRix.Data.ePrepravca._123kurierskcz
+                            Case ObneDor.EcoSun.Data.ePrepravca._123kurierskcz
                                 Dim OZ As New Generovanie123kurier(ade, List, True)
                                 OZ.Generovat()
 
-                            Case ObneDor.SelneRix.Data.ePrepravca.tlacDoWebovejFaktury, ObneDor.SelneRix.Data.ePrepravca.vratane_cestovneho_podla_vahy
+                            Case ObneDor.EcoSun.Data.ePrepravca.tlacDoWebovejFaktury, ObneDor.EcoSun.Data.ePrepravca.vratane_cestovneho_podla_vahy
                                 If ade.SpolocneAppData.Baz Then
                                     VyradDokladZoSkladu(ldoklad)
-                                    If prepravca = ObneDor.SelneRix.Data.ePrepravca.vratane_cestovneho_podla_vahy Then ldoklad.TopTransPoslane = True
+                                    If prepravca = ObneDor.EcoSun.Data.ePrepravca.vratane_cestovneho_podla_vahy Then ldoklad.TopTransPoslane = True
                                     dUow.CommitChanges()
                                     Info.ListRiadokPridat(DevExpress.XtraEditors.DXErrorProvider.ErrorType.Information,
                                                           "Doklad je pripravený k odberu",
@@ -294,21 +294,21 @@ Public Class GridKontrolaVE
 
                                 End If
 
-                            Case ObneDor.SelneRix.Data.ePrepravca.DPD
+                            Case ObneDor.EcoSun.Data.ePrepravca.DPD
                                 Dim d = New GenerovanieDPD(ade, List)
                                 d.Generovat()
 
-                            Case ObneDor.SelneRix.Data.ePrepravca.Packeta
+                            Case ObneDor.EcoSun.Data.ePrepravca.Packeta
                                 Await Packeta(List, ade, dUow)
 
-                            Case ObneDor.SelneRix.Data.ePrepravca.CalririoKurier
+                            Case ObneDor.EcoSun.Data.ePrepravca.CalririoKurier
                                 Await CalririoKurierAsync(ldoklad, ade, dUow)
                         End Select
 
                         ' DPD_SDS is excluded because SDS already releases its documents from
                         ' stock. In every other case a failed or skipped order leaves the progress
                         ' list open for the user.
-                        If ade.SpolocneAppData.Baz AndAlso ldoklad.ObjednanaPreprava AndAlso Not prepravca = ObneDor.SelneRix.Data.ePrepravca.DPD_SDS Then
+                        If ade.SpolocneAppData.Baz AndAlso ldoklad.ObjednanaPreprava AndAlso Not prepravca = ObneDor.EcoSun.Data.ePrepravca.DPD_SDS Then
                             VyradDokladZoSkladu(ldoklad)
                             dUow.CommitChanges()
                             Info.ListKoniec()
@@ -330,7 +330,7 @@ Public Class GridKontrolaVE
         ' The attachment is added in a fresh unit of work, after the one above is disposed.
         If CalririoService.PrilohaPreDoklad.Item1 <> String.Empty Then
             Using dUow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(ade)
-                Dim ldoklad = dUow.FindObject(Of Data.tDokladVE)(CriteriaOperator.Parse("Oid=?", OidDoklad))
+                Dim ldoklad = dUow.FindObject(Of ObneDor.EcoSun.Data.tDokladVE)(CriteriaOperator.Parse("Oid=?", OidDoklad))
                 With CalririoService.PrilohaPreDoklad : CalririoService.PridajDokladuPrilohu(ade, ldoklad, .Item1, .Item2, .Item3) : End With
                 dUow.CommitChanges()
             End Using

@@ -1096,15 +1096,15 @@ Public Class ImportIneCsvShellFakturaDosla
         Try
             Dim KatalogoveCisloKatalog As ObneDor.EcoSun.Data.tKatalog
             Dim Karta As ObneDor.EcoSun.Data.tKarta
-            KatalogoveCisloKatalog = dbUow.FindObject(Of SelneRix.Data.tKatalog)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? ", "Cislo"), iCislo))
+            KatalogoveCisloKatalog = dbUow.FindObject(Of ObneDor.EcoSun.Data.tKatalog)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? ", "Cislo"), iCislo))
             If KatalogoveCisloKatalog Is Nothing Then
                 KatalogoveCisloKatalog = New ObneDor.EcoSun.Data.tKatalog(dbUow)
                 KatalogoveCisloKatalog.Cislo = iCislo
                 KatalogoveCisloKatalog.Nazov = iCislo
                 KatalogoveCisloKatalog.KatalogoveCislo = iCislo
 
-                KatalogoveCisloKatalog.DphSadzba = dbUow.FindObject(Of SelneRix.Data.tDphSadzba)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?", "Percento"), Uow.AplikaciaDataSelneRix.ZakladnaSadzbaDPH))
-                Dim MJ As tMJ = dbUow.FindObject(Of SelneRix.Data.tMJ)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?", "Kod"), strMJ))
+                KatalogoveCisloKatalog.DphSadzba = dbUow.FindObject(Of ObneDor.EcoSun.Data.tDphSadzba)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?", "Percento"), Uow.AplikaciaDataSelneRix.ZakladnaSadzbaDPH))
+                Dim MJ As tMJ = dbUow.FindObject(Of ObneDor.EcoSun.Data.tMJ)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?", "Kod"), strMJ))
                 If MJ Is Nothing Then
                     MJ = New tMJ(dbUow)
                     MJ.Kod = strMJ
@@ -1118,7 +1118,7 @@ Public Class ImportIneCsvShellFakturaDosla
             ' The warehouse is reloaded into dbUow because XPO objects cannot be referenced across
             ' sessions. For the same reason, the card is returned through the caller's unit of
             ' work.
-            Karta.Sklad = dbUow.GetObjectByOid(Of SelneRix.Data.tSklad)(contiSklad)
+            Karta.Sklad = dbUow.GetObjectByOid(Of ObneDor.EcoSun.Data.tSklad)(contiSklad)
             dbUow.CommitChanges()
             GUID = Karta.Oid
 

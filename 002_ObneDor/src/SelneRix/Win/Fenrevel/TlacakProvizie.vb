@@ -269,9 +269,9 @@ Public Class TlacakProvizie
                                                                   Where evy.Contains(p.DokladFS.Oid)
             If OrgJed IsNot Nothing Then
                 If UzivajDL = True Then
-                    polozky = polozky.Where(Function(x) CType(x.DokladFS, SelneRix.Data.tDokladFenrevelShop).Organizacia.OrganizacnaJednotka Is OrgJed)
+                    polozky = polozky.Where(Function(x) CType(x.DokladFS, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.OrganizacnaJednotka Is OrgJed)
                 Else
-                    polozky = polozky.Where(Function(x) If(CType(x.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka Is Nothing, CType(x.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Organizacia.OrganizacnaJednotka, CType(x.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka) Is OrgJed)
+                    polozky = polozky.Where(Function(x) If(CType(x.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka Is Nothing, CType(x.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Organizacia.OrganizacnaJednotka, CType(x.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka) Is OrgJed)
                 End If
             Else
             End If
@@ -293,9 +293,9 @@ Public Class TlacakProvizie
             If UzivajDL = True Then
                 ' The filter runs in memory because pomColNove is typed IEnumerable. Is compares
                 ' instances, which match here because both sides come from Uow.
-                pomColNove = pomColNove.Where(Function(x) CType(x.DokladFS, SelneRix.Data.tDokladFenrevelShop).Organizacia.OrganizacnaJednotka Is OrgJed)
+                pomColNove = pomColNove.Where(Function(x) CType(x.DokladFS, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.OrganizacnaJednotka Is OrgJed)
             Else
-                pomColNove = pomColNove.Where(Function(x) If(CType(x.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka Is Nothing, CType(x.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Organizacia.OrganizacnaJednotka, CType(x.DokladFS, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka) Is OrgJed)
+                pomColNove = pomColNove.Where(Function(x) If(CType(x.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka Is Nothing, CType(x.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Organizacia.OrganizacnaJednotka, CType(x.DokladFS, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka.OrganizacnaJednotka) Is OrgJed)
             End If
             ' The unit's name, or the all-units text, goes into the third heading of every row.
             NadpisDatumyUhrad = NadpisDatumyUhrad + ". Org.jednotka:" + OrgJed.OrgJed

@@ -40,7 +40,7 @@ Partial Public Class uPanelGridVe
             aTaskZooformat = SpolFunES.AutomatGenerovaniePDF_v2_Async(New uPanelGridVe With {.oAplikaciaWin = Me.oAplikaciaWin, .oAplikaciaData = Me.ADE, .Uow = CType(EditDoklad, XpoSelneRix).Uow, .PomObjectType = GetType(tDokladVE)}, If(EditDoklad.Mena Is Nothing, 132, 135), EditDoklad)
         End If
 
-        Dim aFL As New GenerovanieMailSablonaWin(CType(oAplikaciaWin, ObneDor.SelneRix.Win.AplikaciaWinSelneRix))
+        Dim aFL As New GenerovanieMailSablonaWin(CType(oAplikaciaWin, ObneDor.EcoSun.Win.AplikaciaWinEcoSun))
         ' The flag and the task travel together as a tuple; the task is Nothing whenever the flag
         ' is False.
         aFL.VyberSablonaGenerujPosli(Me, EditDoklad, (aPrilozitPdf, aTaskZooformat))
@@ -74,7 +74,7 @@ Partial Public Class uPanelGridVe
         Dim aF As New FormPoklesObratov(oAplikaciaWin, aPopisUziv)
         If aF.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' The body sent is the same HTML shown in the dialog.
-            Dim aPoslane = ObneDor.SelneRix.Data.MailySelneRix.Posli(aF.VratEmailyAdresantov, String.Empty, String.Empty, "Prehľad poklesu v obratoch", aPopisUziv, ObneDor.Fw.Base.eMailyFormatTela.html, Nothing, Nothing)
+            Dim aPoslane = ObneDor.EcoSun.Data.MailySelneRix.Posli(aF.VratEmailyAdresantov, String.Empty, String.Empty, "Prehľad poklesu v obratoch", aPopisUziv, ObneDor.Fw.Base.eMailyFormatTela.html, Nothing, Nothing)
             If aPoslane Then
                 MsgBox("Email sa podarilo odoslať.", vbOKOnly, "Oznamenie o odoslani emailu.")
             Else

@@ -18,7 +18,7 @@ Partial Public Class uPanelGridVe
         ' DirectCast throws InvalidCastException if the application data is not
         ' AplikaciaDataSelnerix. The same holds for every cast of Faktura below, so the invoice
         ' must be a tDokladFS, a tDokladPEVE, a tDokladFenrevelShop and a tDoklad.
-        Dim ns = DirectCast(Me.Uow.AplikaciaData, SelneRix.Data.AplikaciaDataSelnerix).Nastavenia
+        Dim ns = DirectCast(Me.Uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia
         Dim vo = ns.Global.VlastnaOrganizacia
         Dim vlastneic = vo.ICDPH
         Dim pocZnakov = Len(vo.ICDPH)
@@ -31,16 +31,16 @@ Partial Public Class uPanelGridVe
         ' Only when the Velvovik setting is on and the buyer's name contains "metro",
         ' case-insensitively. This flag suppresses the reverse-charge marker at the end of the
         ' line.
-        Dim jeMetro = ADE.SpolocneAppDataSelneRix.Velvovik AndAlso DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).Nazov.ToLower.Contains("metro")
+        Dim jeMetro = ADE.SpolocneAppDataSelneRix.Velvovik AndAlso DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov.ToLower.Contains("metro")
         ' PadRight only pads and never shortens. This field stays 15 wide only while the invoice
         ' number has at most 15 characters.
-        riadok &= "HDR" & CStr(DirectCast(Faktura, SelneRix.Data.tDokladFS).CisloFa).PadRight(15, " "c)      'cislo faktury
+        riadok &= "HDR" & CStr(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).CisloFa).PadRight(15, " "c)      'cislo faktury
         ' A credit note gets 381 whatever its collective-document type. Otherwise a fixed
         ' collective document gets 380 and any other type gets 385.
-        If DirectCast(Faktura, SelneRix.Data.tDoklad).Dobropis Then
+        If DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).Dobropis Then
             hlv = "381"
         Else
-            If DirectCast(Faktura, SelneRix.Data.tDokladPEVE).TypZbernehoDokladu = SelneRix.Data.eTypZbernyDoklad.Pevny Then
+            If DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladPEVE).TypZbernehoDokladu = SelneRix.Data.eTypZbernyDoklad.Pevny Then
                 hlv = "380"
             Else
                 hlv = "385"
@@ -49,21 +49,21 @@ Partial Public Class uPanelGridVe
         riadok &= EdiNastavDlzkuRight(hlv, 3, True, True)                                                              'typ dokladu
         hlv = "9"          'povodna hodnota - original 
         riadok &= EdiNastavDlzkuRight(hlv, 3, True, True)
-        hlv = If(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Datum.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Datum.ToString("yyyyMMdd"), "")       'datum vystavja
+        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.ToString("yyyyMMdd"), "")       'datum vystavja
         riadok &= EdiNastavDlzkuRight(hlv, 8, True, True)
         ' Delivery date falls back to the issue date, then to blank.
-        hlv = If(DirectCast(Faktura, SelneRix.Data.tDoklad).DatumDanPln.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDoklad).DatumDanPln.ToString("yyyyMMdd"), If(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Datum.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Datum.ToString("yyyyMMdd"), ""))   'datum dodania tovaru
+        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).DatumDanPln.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).DatumDanPln.ToString("yyyyMMdd"), If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.ToString("yyyyMMdd"), ""))   'datum dodania tovaru
         riadok &= EdiNastavDlzkuRight(hlv, 8, True, True)
-        hlv = If(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Datum.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Datum.ToString("yyyyMMdd"), "")       'datum vystaveni
+        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.ToString("yyyyMMdd"), "")       'datum vystaveni
         riadok &= EdiNastavDlzkuRight(hlv, 8, True, True)
-        hlv = If(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Datum.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Datum.ToString("yyyyMMdd"), "")       'datum danoveho plneni (vystaveni dobropisu?)
+        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.ToString("yyyyMMdd"), "")       'datum danoveho plneni (vystaveni dobropisu?)
         riadok &= EdiNastavDlzkuRight(hlv, 8, True, True)
         ' Only variants 3 and 9 repeat the issue date here. The others still write two blank
         ' 8-character fields so that later positions do not move.
         If modifikacia.IsInList(3, 9) Then
-            hlv = If(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Datum.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Datum.ToString("yyyyMMdd"), "")       'datum vystaveni
+            hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.ToString("yyyyMMdd"), "")       'datum vystaveni
             riadok &= EdiNastavDlzkuRight(hlv, 8, True, True)
-            hlv = If(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Datum.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Datum.ToString("yyyyMMdd"), "")       'datum  danoveho plneni
+            hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Datum.ToString("yyyyMMdd"), "")       'datum  danoveho plneni
             riadok &= EdiNastavDlzkuRight(hlv, 8, True, True)
         Else
             hlv = ""       'datum vystaveni
@@ -72,25 +72,25 @@ Partial Public Class uPanelGridVe
             riadok &= EdiNastavDlzkuRight(hlv, 8, True, True)
         End If
 
-        hlv = If(DirectCast(Faktura, SelneRix.Data.tDokladFS).DatumSplatnosti.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDokladFS).DatumSplatnosti.ToString("yyyyMMdd"), "")     'datum splatnosti
+        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).DatumSplatnosti.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).DatumSplatnosti.ToString("yyyyMMdd"), "")     'datum splatnosti
         riadok &= EdiNastavDlzkuRight(hlv, 8, True, True)
         ' Cash gives "10"; every other payment method gives "42".
-        hlv = If(DirectCast(Faktura, SelneRix.Data.tDoklad).FormaUhrady = SelneRix.Data.eFormaUhrady.Hotovost, "10", "42")     'spsob zapaty
+        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).FormaUhrady = SelneRix.Data.eFormaUhrady.Hotovost, "10", "42")     'spsob zapaty
         riadok &= EdiNastavDlzkuRight(hlv, 3, True, True)
         hlv = ""        'transportation|bill of lading
         riadok &= EdiNastavDlzkuRight(hlv, 15, True, True)
         hlv = ""
         ' With several orders the last one wins. In selridex mode the external order number replaces
         ' VS_OBJ.
-        For Each obj As SelneRix.Data.tDokladOPF2FS In DirectCast(Faktura, SelneRix.Data.tDokladFS).Objednavky
+        For Each obj As ObneDor.EcoSun.Data.tDokladOPF2FS In DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).Objednavky
             hlv = obj.Objednavka.VS_OBJ
             If ADE.SpolocneAppDataSelneRix.selridex Then hlv = obj.Objednavka.CisloExternejOBJ
         Next
         ' With no linked orders, or an empty value from the last one, the invoice's own external
         ' order number is used.
         If hlv.IsEmpty Then
-            If DirectCast(Faktura, SelneRix.Data.tDoklad).CisloExternejOBJ IsNot Nothing Then
-                hlv = DirectCast(Faktura, SelneRix.Data.tDoklad).CisloExternejOBJ
+            If DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).CisloExternejOBJ IsNot Nothing Then
+                hlv = DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).CisloExternejOBJ
             End If
         End If
         riadok &= EdiNastavDlzkuRight(hlv, 15, True, True)
@@ -100,12 +100,12 @@ Partial Public Class uPanelGridVe
         riadok &= EdiNastavDlzkuRight(hlv, 15, True, True)
         hlv = ""        'date of from special docu
         riadok &= EdiNastavDlzkuRight(hlv, 8, True, True)
-        hlv = If(DirectCast(Faktura, SelneRix.Data.tDokladFS).Cislo <> 0, DirectCast(Faktura, SelneRix.Data.tDokladFS).Cislo.ToString, "")        'document number
+        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).Cislo <> 0, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).Cislo.ToString, "")        'document number
         riadok &= EdiNastavDlzkuRight(hlv, 15, True, True)
         ' The tax date is written only together with a nonzero document number; otherwise the
         ' field stays blank.
-        If DirectCast(Faktura, SelneRix.Data.tDokladFS).Cislo <> 0 Then
-            hlv = If(DirectCast(Faktura, SelneRix.Data.tDoklad).DatumDanPln.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDoklad).DatumDanPln.ToString("yyyyMMdd"), "")       'datum danoveho plneni 
+        If DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).Cislo <> 0 Then
+            hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).DatumDanPln.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).DatumDanPln.ToString("yyyyMMdd"), "")       'datum danoveho plneni 
             riadok &= EdiNastavDlzkuRight(hlv, 8, True, True)
         Else
             hlv = ""         'datum danoveho plneni 
@@ -113,7 +113,7 @@ Partial Public Class uPanelGridVe
         End If
         ' A credit note puts "IV " in the type field but leaves the referenced invoice number and
         ' date blank.
-        If DirectCast(Faktura, SelneRix.Data.tDoklad).Dobropis Then
+        If DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).Dobropis Then
             hlv = "IV "         'typ faktury
             riadok &= EdiNastavDlzkuRight(hlv, 3, True, True)
             hlv = ""         'numer faktury
@@ -135,29 +135,29 @@ Partial Public Class uPanelGridVe
         ' either is missing. Other variants use the buyer's EAN.
         If modifikacia.IsInList(2, 5) Then
             'kod nemca,rgs alebo kod prevadzky
-            hlv = If(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia Is Nothing, "", If(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka Is Nothing, "", If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka, SelneRix.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka, SelneRix.Data.tOrganizaciaBase).EAN, "")))
+            hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia Is Nothing, "", If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka Is Nothing, "", If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN, "")))
         Else
             ' Organizacia is dereferenced without a null check here and below, so the invoice must
             ' have a buyer.
-            hlv = If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).EAN, "")
+            hlv = If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN, "")
         End If
         riadok &= EdiNastavDlzkuRight(hlv, 17, True, True)
 
-        hlv = If(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia.ICO.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia.ICO, "")  'coOrganizazionNumer
+        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.ICO.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.ICO, "")  'coOrganizazionNumer
         riadok &= EdiNastavDlzkuRight(hlv, 15, True, True)
         If modifikacia.IsInList(7) Then
             ' Variant 7 prefers the buyer's ICDPH and falls back to DIC even when DIC is empty.
-            hlv = If(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia.ICDPH.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia.ICDPH, DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia.DIC)
+            hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.ICDPH.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.ICDPH, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.DIC)
         Else
-            hlv = If(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia.DIC.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia.DIC, "")  'coOrganizazionNumer
+            hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.DIC.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.DIC, "")  'coOrganizazionNumer
         End If
         riadok &= EdiNastavDlzkuRight(hlv, 15, True, True)
 
         If modifikacia.IsInList(2, 5) Then
             'kod nemca,rgs alebo kod prevadzky
-            hlv = If(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia Is Nothing, "", If(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka Is Nothing, "", If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka, SelneRix.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka, SelneRix.Data.tOrganizaciaBase).EAN, "")))
+            hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia Is Nothing, "", If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka Is Nothing, "", If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN, "")))
         Else
-            hlv = If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).EAN, "")
+            hlv = If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN, "")
         End If
         riadok &= EdiNastavDlzkuRight(hlv, 17, True, True)
 
@@ -165,18 +165,18 @@ Partial Public Class uPanelGridVe
         ' there is no delivery address at all, the field stays blank.
         If modifikacia.IsInList(2, 5, 7, 3, 8, 9, 10) Then
             'kod nemca,rgs alebo kod prevadzky
-            hlv = If(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia Is Nothing, "", If(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka Is Nothing, If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).EAN, ""), If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka, SelneRix.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka, SelneRix.Data.tOrganizaciaBase).EAN, If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).EAN, ""))))
+            hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia Is Nothing, "", If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka Is Nothing, If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN, ""), If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN, If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN, ""))))
         Else
-            hlv = If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).EAN, "")
+            hlv = If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN, "")
         End If
         riadok &= EdiNastavDlzkuRight(hlv, 17, True, True)
-        Dim hlvObjednatela = DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).EAN
+        Dim hlvObjednatela = DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN
         ' Variant 3 under Velvovik sends the buyer's EDI invoicing place instead of its EAN.
-        If modifikacia = 3 AndAlso ADE.SpolocneAppDataSelneRix.Velvovik Then hlvObjednatela = DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia.EDIFakturacneMiesto
+        If modifikacia = 3 AndAlso ADE.SpolocneAppDataSelneRix.Velvovik Then hlvObjednatela = DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.EDIFakturacneMiesto
         hlv = If(hlvObjednatela.IsNotEmpty, hlvObjednatela, "")        'VAT_Number 
         riadok &= EdiNastavDlzkuRight(hlv, 17, True, True)
 
-        hlv = If(DirectCast(vo, SelneRix.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(vo, SelneRix.Data.tOrganizaciaBase).EAN, "")        'invoice
+        hlv = If(DirectCast(vo, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(vo, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN, "")        'invoice
         riadok &= EdiNastavDlzkuRight(hlv, 17, True, True)
 
         hlv = If(vo.ICO.IsNotEmpty, vo.ICO, "")      'tax_registration_number
@@ -192,16 +192,16 @@ Partial Public Class uPanelGridVe
         hlv = ""     'registracie, ICCTEC
         riadok &= EdiNastavDlzkuRight(hlv, 10, True, True)
         If modifikacia.IsInList(2, 3, 5, 7, 8, 9, 10) Then
-            hlv = If(DirectCast(vo, SelneRix.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(vo, SelneRix.Data.tOrganizaciaBase).EAN, "")        'market value system tax registration number
+            hlv = If(DirectCast(vo, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN.IsNotEmpty, DirectCast(vo, ObneDor.EcoSun.Data.tOrganizaciaBase).EAN, "")        'market value system tax registration number
         Else
             hlv = ""
         End If
         riadok &= EdiNastavDlzkuRight(hlv, 17, True, True)
-        hlv = If(DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU Is Nothing, "", If(DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU.CisloUctu.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU.CisloUctu, ""))
+        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU Is Nothing, "", If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU.CisloUctu.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU.CisloUctu, ""))
         ' This field uses the Left padding helper, unlike its neighbours. Keep the helper with the
         ' field if fields are reordered.
         riadok &= EdiNastavDlzkuLeft(hlv, 17, True, True)      'bankASnumber
-        hlv = If(DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU Is Nothing, "", If(DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU.KodBanky.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU.KodBanky, ""))
+        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU Is Nothing, "", If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU.KodBanky.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU.KodBanky, ""))
         riadok &= EdiNastavDlzkuRight(hlv, 4, True, True)      'kod Banky
         ' Variant 5 leaves the presentation method blank; all others send "0308".
         If modifikacia = 5 Then
@@ -211,12 +211,12 @@ Partial Public Class uPanelGridVe
         End If
         riadok &= EdiNastavDlzkuRight(hlv, 4, True, True)      'Pmt_presentationMethod
         ' The invoice number again, at width 10 instead of 15; blank when zero.
-        hlv = If(DirectCast(Faktura, SelneRix.Data.tDokladFS).CisloFa <> 0, DirectCast(Faktura, SelneRix.Data.tDokladFS).CisloFa.ToString, "")    'reference n 
+        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).CisloFa <> 0, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).CisloFa.ToString, "")    'reference n 
         riadok &= EdiNastavDlzkuRight(hlv, 10, True, True)
         hlv = ""
         riadok &= EdiNastavDlzkuRight(hlv, 10, True, True)
         ' Defaults to EUR when the currency or its code is missing.
-        hlv = If(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Mena Is Nothing, "EUR", If(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Mena.KodMeny.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Mena.KodMeny, "EUR"))       'Mena
+        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Mena Is Nothing, "EUR", If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Mena.KodMeny.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Mena.KodMeny, "EUR"))       'Mena
         riadok &= EdiNastavDlzkuRight(hlv, 3, True, True)
         ' The record tail differs by variant. Variants 7 and 8 write a 176-character bank and
         ' exchange-rate block (3+8+8+4+34+70+11+35+3). Every other variant writes a 412-character
@@ -244,19 +244,19 @@ Partial Public Class uPanelGridVe
             ' Variant 8 always sends EUR here, even when the invoice currency differs.
             hlv = "EUR"   'mena
             riadok &= EdiNastavDlzkuRight(hlv, 3, True, True)
-            hlv = If(DirectCast(Faktura, SelneRix.Data.tDoklad).DatumDanPln.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDoklad).DatumDanPln.ToString("yyyyMMdd"), "")  'datum kurzu
+            hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).DatumDanPln.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).DatumDanPln.ToString("yyyyMMdd"), "")  'datum kurzu
             riadok &= EdiNastavDlzkuRight(hlv, 8, True, True)
             ' A zero rate is sent as "1.0000". Otherwise 1.2345 becomes "001.2345". The "." in the
             ' format string takes the current culture's decimal separator.
-            hlv = If(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Kurz = 0, "1.0000", DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Kurz.ToString("000.0000"))  'kurs
+            hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Kurz = 0, "1.0000", DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Kurz.ToString("000.0000"))  'kurs
             riadok &= EdiNastavDlzkuLeft(hlv, 8, True, True)       'kurs,kto kolko
             hlv = "1"
             riadok &= EdiNastavDlzkuLeft(hlv, 4, True, True)     'pocet jednotiek
-            hlv = If(DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU Is Nothing, "", If(DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU.IBAN.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU.IBAN, ""))
+            hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU Is Nothing, "", If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU.IBAN.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU.IBAN, ""))
             riadok &= EdiNastavDlzkuRight(hlv, 34, True, True)     'bankASnumber - success
             hlv = ""
             riadok &= EdiNastavDlzkuRight(hlv, 70, True, True)    'banksAddress
-            hlv = If(DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU Is Nothing, "", If(DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU.Swift.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU.Swift, ""))
+            hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU Is Nothing, "", If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU.Swift.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU.Swift, ""))
             riadok &= EdiNastavDlzkuRight(hlv, 11, True, True)    'bank_numer
             hlv = ""
             riadok &= EdiNastavDlzkuRight(hlv, 35, True, True)    'Bank_name
@@ -279,7 +279,7 @@ Partial Public Class uPanelGridVe
             ElseIf modifikacia = 9 Then
                 hlv = ""   'tax_registration_number
             Else
-                hlv = If(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia.ICDPH.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia.ICDPH, "")   'tax_registration_number
+                hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.ICDPH.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia.ICDPH, "")   'tax_registration_number
             End If
             riadok &= EdiNastavDlzkuRight(hlv, 15, True, True)
 
@@ -287,7 +287,7 @@ Partial Public Class uPanelGridVe
             If modifikacia = 9 Then
                 hlv = ""      'bankASnumber - success
             Else
-                hlv = If(DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU Is Nothing, "", If(DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU.IBAN.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU.IBAN, ""))      'bankASnumber - success
+                hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU Is Nothing, "", If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU.IBAN.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU.IBAN, ""))      'bankASnumber - success
             End If
 
             riadok &= EdiNastavDlzkuRight(hlv, 34, True, True)
@@ -295,7 +295,7 @@ Partial Public Class uPanelGridVe
             If modifikacia = 7 Or (modifikacia = 9) Then
                 hlv = ""
             Else
-                hlv = If(DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU Is Nothing, "", If(DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU.Swift.IsNotEmpty, DirectCast(Faktura, SelneRix.Data.tDoklad).VlastnyBU.Swift, ""))
+                hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU Is Nothing, "", If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU.Swift.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).VlastnyBU.Swift, ""))
             End If
             ' Swift is 10 wide in this branch but 11 wide in the variant 8 block.
             riadok &= EdiNastavDlzkuRight(hlv, 10, True, True)   'Swift
@@ -303,7 +303,7 @@ Partial Public Class uPanelGridVe
                 hlv = ""     'pmt_terms_text
             Else
                 ' The buyer's name goes into this field.
-                hlv = If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).Nazov, "")       'Bank_name
+                hlv = If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov, "")       'Bank_name
             End If
             riadok &= EdiNastavDlzkuRight(hlv, 35, True, True)
             hlv = ""     'pmt_explanation_text
@@ -314,14 +314,14 @@ Partial Public Class uPanelGridVe
                 If modifikacia.IsInList(10) Then
                     ' Variant 10 takes the delivery establishment's name. It falls back to the
                     ' buyer's name when the address or establishment is missing or has no name.
-                    hlv = If(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia Is Nothing, If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).Nazov, ""), If(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka Is Nothing, If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).Nazov, ""), If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka, SelneRix.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDoklad).AdresaDorucenia.Prevadzka, SelneRix.Data.tOrganizaciaBase).Nazov, If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).Nazov, ""))))
+                    hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia Is Nothing, If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov, ""), If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka Is Nothing, If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov, ""), If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).AdresaDorucenia.Prevadzka, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov, If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov, ""))))
                 Else
-                    If DirectCast(Faktura, SelneRix.Data.tDoklad).Prevadzka Is Nothing Then
-                        hlv = If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).Nazov, "")
+                    If DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).Prevadzka Is Nothing Then
+                        hlv = If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov, "")
                     Else
                         ' Unlike variant 10, an establishment with an empty name gives a blank
                         ' field, not the buyer's name.
-                        hlv = If(DirectCast(Faktura, SelneRix.Data.tDoklad).Prevadzka Is Nothing, "", If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDoklad).Prevadzka, SelneRix.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDoklad).Prevadzka, SelneRix.Data.tOrganizaciaBase).Nazov, ""))
+                        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).Prevadzka Is Nothing, "", If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).Prevadzka, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).Prevadzka, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov, ""))
                     End If
                 End If
 
@@ -333,7 +333,7 @@ Partial Public Class uPanelGridVe
             If modifikacia.IsInList(5, 7) Then
                 hlv = ""
             Else
-                hlv = If(DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, SelneRix.Data.tDokladFenrevelShop).Organizacia, SelneRix.Data.tOrganizaciaBase).Nazov, "")
+                hlv = If(DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov.IsNotEmpty, DirectCast(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFenrevelShop).Organizacia, ObneDor.EcoSun.Data.tOrganizaciaBase).Nazov, "")
             End If
 
             riadok &= EdiNastavDlzkuRight(hlv, 35, True, True)
@@ -356,7 +356,7 @@ Partial Public Class uPanelGridVe
         If oAplikaciaData.SpolocneAppData.Telbevel = True Then
         Else
             hlv = ""
-            For Each pol In DirectCast(Faktura, SelneRix.Data.tDokladFS).Polozky.Cast(Of SelneRix.Data.tPolFS).OrderBy(Function(x) x.PoradieRiadku)  'podla poradia pri ukladani, nie podla vloženia
+            For Each pol In DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).Polozky.Cast(Of SelneRix.Data.tPolFS).OrderBy(Function(x) x.PoradieRiadku)  'podla poradia pri ukladani, nie podla vloženia
                 ' Any single self-assessed item sets "AE", and the loop stops at the first one.
                 ' Metro buyers always get a blank field.
                 If Not jeMetro AndAlso pol.TuzSamozdanenie Then hlv = "AE" : Exit For

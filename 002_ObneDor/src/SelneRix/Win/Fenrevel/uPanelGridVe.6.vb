@@ -232,7 +232,7 @@ Partial Public Class uPanelGridVe
         ' The check runs only for the Baz setting. The dialog is disposed before the grid is
         ' refreshed.
         If pl.Baz Then
-            Dim grid As New Pu.GridKontrolaVE(Me.oAplikaciaWin, Me.EditDoklad)
+            Dim grid As New ObneDor.SelneRix.Win.Fenrevel.GridKontrolaVE(Me.oAplikaciaWin, Me.EditDoklad)
             grid.ShowDialog()
             grid.Dispose()
             RefreshGrid()
