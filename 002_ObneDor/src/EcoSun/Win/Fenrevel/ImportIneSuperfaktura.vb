@@ -8,6 +8,8 @@ Imports ObneDor.EcoSun.Data
 Imports System.IO
 Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
+Imports ILogger = ObneDor.EcoSun.Data.ILogger
+Imports IFileLogger = ObneDor.EcoSun.Data.IFileLogger
 
 Namespace EcoSun.Win.Fenrevel
 ''' <summary>

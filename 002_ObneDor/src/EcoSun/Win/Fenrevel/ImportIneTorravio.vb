@@ -7,6 +7,8 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 Imports ObneDor.EcoSun.Data
+Imports ILogger = ObneDor.EcoSun.Data.ILogger
+Imports IFileLogger = ObneDor.EcoSun.Data.IFileLogger
 
 Namespace EcoSun.Win.Fenrevel
 ''' <summary>

@@ -6,6 +6,8 @@ Imports ObneDor.EcoSun.Data
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
+Imports ILogger = ObneDor.EcoSun.Data.ILogger
+Imports IFileLogger = ObneDor.EcoSun.Data.IFileLogger
 
 Namespace EcoSun.Win.Fenrevel
 Public Class ImportIneZatazenka

@@ -7,6 +7,7 @@ Imports ObneDor.EcoSun.Win
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
+Imports IFileLogger = ObneDor.EcoSun.Data.IFileLogger
 Namespace EcoSun.Win.Fenrevel
 Friend Module KatalogExtensions
 

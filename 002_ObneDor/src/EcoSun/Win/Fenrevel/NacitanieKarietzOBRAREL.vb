@@ -12,6 +12,7 @@ Imports ObneDor.Fw.Win
 Imports ObneDor.Fw.Win.Enumy
 Imports System.Linq
 Imports ObneDor.EcoSun.Win.Pu
+Imports IFileLogger = ObneDor.EcoSun.Data.IFileLogger
 
 Namespace EcoSun.Win.Fenrevel
 Public Class NacitanieKarietzOBRAREL

@@ -221,7 +221,7 @@ Partial Public Class uPanelGridKarta
         Me.VyberSkladuHelper.NastavVybranySklad(Guid.Empty)
     End Sub
 
-    Private Sub ZmenaSkladuZToolbaru(lSkladOid As Guid) Handles VyberSkladuHelper.ZmenaSkladu
+    Private Sub ZmenaSkladuZToolbaru(lSkladOid As Guid) Handles _VyberSkladuHelper.ZmenaSkladu
         RaiseEvent ZmenaSkladu(lSkladOid)
     End Sub
 

@@ -27,8 +27,6 @@ Namespace EcoSun.Win.Fenrevel
     Partial Public Class FormFenrevelAnalytika
         Inherits bXtraForm
 
-        Private TabulkaParametrov, TabulkaPenaznychParametrov, TabulkaCielov As DataTable
-        Private PohladyInicializovane, ChybaSuboruPohladov As Boolean
 
 #Region "Filtre"
 

@@ -15,7 +15,6 @@ Partial Public Class uPanelGridKarta
 
 
 #Region " ======================================================== Public "
-    Public Event ZmenaSkladu As ZmenaSkladuEventHandler
 
     Private Sub uPanelGridPol_BeforeDelete(DeleteObject As XPObjectObneDor, ByRef CancelDelete As Boolean, ByRef HlaskaMazania As List(Of String)) Handles Me.BeforeDelete
         Dim oKarta = CType(DeleteObject, tKarta)

@@ -6,7 +6,6 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelPredajneCeny
     Inherits ObneDor.Fw.Win.bXtraUserControl
 
-    Private ofrmEditDetail As ObneDor.Fw.Win._frmEditDetail
 
     Private Sub DajHistoriuCeny(ByVal eCenoveHladiny As ObneDor.EcoSun.Data.eCenoveHladiny)
         Dim lParVyberu As New GridHistoriaCeny.ParamVyberuCeny
