@@ -61,6 +61,11 @@ Public Enum eTypStav
     Ziadny = Nic
     ' g002: 002's name of a plain print row (TlacakObjektFenrevel)
     Standardny = Nic
+    ' g002: 002's print dialogs: a user's own report row (ChcemPridatVlastne with its ParentIndex), a row with own reports
+    Vlastny = jeVlastny
+    Vlastne = jeVlastny
+    ma = MaVlastne
+    eStandardny = Nic
 End Enum
 
 ''' <summary>

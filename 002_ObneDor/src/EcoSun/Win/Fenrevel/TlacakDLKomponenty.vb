@@ -37,7 +37,7 @@ Public Class TlacakDLKomponenty
             oTlacakEcoSunZGridu.BRadioGroupBase.Properties.Items(3).Enabled = False
         End If
     End Sub
-    Public Sub New(ByVal lParamParEcoSun As TlacakParametreEcoSun, ByVal lstruTlacakTree As ObneDor.SelneRix.Win.TlacakForm.TlacakTreeItem, ByVal lAplikaciaWinEcoSun As AplikaciaWinEcoSun)
+    Public Sub New(ByVal lParamParEcoSun As TlacakParametreEcoSun, ByVal lstruTlacakTree As ObneDor.EcoSun.Win.TlacakForm.TlacakTreeItem, ByVal lAplikaciaWinEcoSun As AplikaciaWinEcoSun)
         MyBase.New(lParamParEcoSun, lstruTlacakTree, lAplikaciaWinEcoSun)
 
 

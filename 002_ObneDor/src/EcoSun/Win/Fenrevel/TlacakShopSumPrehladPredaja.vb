@@ -18,7 +18,7 @@ Public Class TlacakShopSumPrehladPredaja
         InitializeComponent()
     End Sub
 
-    Public Sub New(ByVal lParamParEcoSun As ObneDor.EcoSun.Win.TlacakParametreEcoSun, ByVal lstruTlacakTree As ObneDor.SelneRix.Win.TlacakForm.TlacakTreeItem, ByVal lAplikaciaWinEcoSun As AplikaciaWinEcoSun)
+    Public Sub New(ByVal lParamParEcoSun As ObneDor.EcoSun.Win.TlacakParametreEcoSun, ByVal lstruTlacakTree As ObneDor.EcoSun.Win.TlacakForm.TlacakTreeItem, ByVal lAplikaciaWinEcoSun As AplikaciaWinEcoSun)
         MyBase.New(lParamParEcoSun, lstruTlacakTree, lAplikaciaWinEcoSun)
         ' The panel may be Nothing. Filters and the heading then skip the panel-based conditions,
         ' but PoShowGroup requires it.
