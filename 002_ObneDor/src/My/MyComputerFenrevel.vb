@@ -18,3 +18,19 @@ Namespace EcoSun.Win.Fenrevel.My
     End Module
 
 End Namespace
+
+Namespace EcoSun.Win.Fenrevel.My
+
+    ' My.Application (GodMode lists the loaded assemblies) is passed on to the compiler's own as well.
+    <Global.Microsoft.VisualBasic.HideModuleName()>
+    Friend Module MyApplicationFenrevel
+
+        Friend ReadOnly Property Application() As Global.ObneDor.My.MyApplication
+            Get
+                Return Global.ObneDor.My.MyProject.Application
+            End Get
+        End Property
+
+    End Module
+
+End Namespace
