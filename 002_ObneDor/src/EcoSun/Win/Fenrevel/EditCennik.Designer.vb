@@ -42,7 +42,7 @@ Partial Class EditCennik
         Me.BImgComBoxEditTypCennika = New ObneDor.Fw.Win.bImageComboBoxEdit()
         Me.BImgComBoxEditPlatnost = New ObneDor.Fw.Win.bImageComboBoxEdit()
         Me.UPanelGridPolozky = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridCennikPolozky()
-        Me.UPanelGridPartneri = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridPartneri()
+        Me.UPanelGridPartneri = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridPartneri()
         Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()
         Me.LayoutControlGroup3 = New ObneDor.Fw.Win.bLayoutControlGroup()
@@ -970,7 +970,7 @@ Partial Class EditCennik
     Friend WithEvents BImgComBoxEditTypCennika As ObneDor.Fw.Win.bImageComboBoxEdit
     Friend WithEvents BTextEditNazov As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents UPanelGridPolozky As ObneDor.EcoSun.Win.Fenrevel.uPanelGridCennikPolozky
-    Friend WithEvents UPanelGridPartneri As ObneDor.EcoSun.Win.Fenrevel.uPanelGridPartneri
+    Friend WithEvents UPanelGridPartneri As ObneDor.SelneRix.Win.Fenrevel.uPanelGridPartneri
     Friend WithEvents BRepositoryItemCalcEdit2 As ObneDor.Fw.Win.bRepositoryItemCalcEdit
     Friend WithEvents BRepositoryItemCalcEdit1 As ObneDor.Fw.Win.bRepositoryItemCalcEdit
     Friend WithEvents BRepositoryItemCalcEdit3 As ObneDor.Fw.Win.bRepositoryItemCalcEdit

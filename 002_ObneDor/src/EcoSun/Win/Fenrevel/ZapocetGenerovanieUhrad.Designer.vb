@@ -38,7 +38,7 @@ Partial Class ZapocetGenerovanieUhrad
         Me.LayoutControlItemDruh = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItemUcet = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItemDatum = New ObneDor.Fw.Win.bLayoutControlItem()
-        Me.ButtonEditKurz = New ObneDor.EcoSun.Win.Fenrevel.bButtonEditKurz()
+        Me.ButtonEditKurz = New ObneDor.EcoSun.Win.bButtonEditKurz()
         Me.BLayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControlMain, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BLayoutControlMain.SuspendLayout()
@@ -344,7 +344,7 @@ Partial Class ZapocetGenerovanieUhrad
     Friend WithEvents LayoutControlItemDatum As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlItemCislo As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents ButtonEditKurz As ObneDor.EcoSun.Win.Fenrevel.bButtonEditKurz
+    Friend WithEvents ButtonEditKurz As ObneDor.EcoSun.Win.bButtonEditKurz
     Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
 End Class
 End Namespace

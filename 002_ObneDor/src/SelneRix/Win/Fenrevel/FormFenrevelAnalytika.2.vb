@@ -4,16 +4,11 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class FormFenrevelAnalytika
     Inherits ObneDor.Fw.Win.bXtraForm
 
-    Private Sekcia As String
 
-    Friend WithEvents gridSuhrn As Fw.Win.bGridControl
-    Friend WithEvents spinMnozstvo As Fw.Win.bSpinEdit
-    Friend WithEvents checkMnozstvoAbsolutne As Fw.Win.bCheckEdit
-    Friend WithEvents spinMnozstvoAbsolutne As Fw.Win.bSpinEdit
 
     Private Function VybratePolozky() As List(Of FenrevelAnalytikaPolozka)
         ' When the filter changed after loading, the result is stale and nothing counts as

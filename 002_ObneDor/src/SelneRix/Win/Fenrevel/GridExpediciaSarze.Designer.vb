@@ -28,7 +28,7 @@ Partial Class GridExpediciaSarze
         Me.BXtraTabControl1 = New ObneDor.Fw.Win.bXtraTabControl()
         Me.tabPolozky = New ObneDor.Fw.Win.bXtraTabPage()
         Me.tabDoklady = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.UPanelGridExpedicia = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridExpediciaSarze()
+        Me.UPanelGridExpedicia = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridExpediciaSarze()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.BLayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.SimpleSeparator1 = New DevExpress.XtraLayout.SimpleSeparator()
@@ -213,7 +213,7 @@ Partial Class GridExpediciaSarze
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents RepositoryItemLookUpEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
     Friend WithEvents RepositoryItemSpinEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemSpinEdit
-    Friend WithEvents UPanelGridExpedicia As ObneDor.SelneRix.Win.Fenrevel.uPanelGridExpediciaSarze
+    Friend WithEvents UPanelGridExpedicia As ObneDor.EcoSun.Win.Fenrevel.uPanelGridExpediciaSarze
     Friend WithEvents BLayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents SimpleSeparator1 As DevExpress.XtraLayout.SimpleSeparator
     Friend WithEvents BXtraTabControl1 As ObneDor.Fw.Win.bXtraTabControl

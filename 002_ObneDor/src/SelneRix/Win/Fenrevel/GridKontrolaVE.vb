@@ -13,11 +13,11 @@ Public Class GridKontrolaVE
     ''' Owned by this form. Every loaded line belongs to it, so a commit writes all scan counts at
     ''' once.
     ''' </summary>
-    Private dUow As Data.UnitOfWorkSelneRix
-    Private lDoklad As Data.tDokladVE
-    Public Polozka As Data.tPolFS
+    Private dUow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun
+    Private lDoklad As ObneDor.EcoSun.Data.tDokladVE
+    Public Polozka As ObneDor.EcoSun.Data.tPolFS
     Private oAplikaciaWin As AplikaciaWin
-    Private Data As DevExpress.Xpo.XPCollection(Of Data.tPolFS)
+    Private Data As DevExpress.Xpo.XPCollection(Of ObneDor.EcoSun.Data.tPolFS)
     Sub New()
 
         ' Toto volanie je vyžadované dizajnérom.
@@ -26,12 +26,12 @@ Public Class GridKontrolaVE
 
     End Sub
 
-    Sub New(ByVal lAplikaciaWin As AplikaciaWin, ByVal doklad As Data.tDokladVE)
+    Sub New(ByVal lAplikaciaWin As AplikaciaWin, ByVal doklad As ObneDor.EcoSun.Data.tDokladVE)
         MyBase.New(lAplikaciaWin)
         Me.lDoklad = doklad
         Me.oAplikaciaWin = lAplikaciaWin
         ' Must exist before Load, which queries the lines through it.
-        dUow = New Data.UnitOfWorkSelneRix(Me.AplikaciaData)
+        dUow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(Me.AplikaciaData)
         ' Toto volanie je vyžadované dizajnérom.
         InitializeComponent()
         ' Pridajte všetky inicializačné práce po volaní InitializeComponent().
@@ -42,11 +42,11 @@ Public Class GridKontrolaVE
         If Not DesignMode Then
             'za ucel ma iba vytvorit us, aby ked sa mi zmeni stav polozky ... alebo cokolvek ine, aby nenastali problemy
             '- XPCollection is not allowed to filter or sort data when it's used as a collection property of a persistent class.
-            Data = New Fw.Data.XPCollectionSun(Of Data.tPolFS)(dUow, False)
+            Data = New Fw.Data.XPCollectionSun(Of ObneDor.EcoSun.Data.tPolFS)(dUow, False)
             ' Only lines of this document that have a catalog card and a Charakter other than 30
             ' are loaded, and none at all once shipping is already ordered. Filling by AddRange
             ' keeps the collection free to filter and sort.
-            Data.AddRange(New DevExpress.Xpo.XPQuery(Of Data.tPolFS)(dUow).Where(Function(p) p.DokladFS.Oid = lDoklad.Oid AndAlso p.DokladVE.ObjednanaPreprava = False AndAlso p.Katalog IsNot Nothing AndAlso p.Katalog.Charakter <> 30))
+            Data.AddRange(New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tPolFS)(dUow).Where(Function(p) p.DokladFS.Oid = lDoklad.Oid AndAlso p.DokladVE.ObjednanaPreprava = False AndAlso p.Katalog IsNot Nothing AndAlso p.Katalog.Charakter <> 30))
             UPanelGridKontrolaVE.ZakazEdit = True
             UPanelGridKontrolaVE.NechcemNovyDvojklik = True
             UPanelGridKontrolaVE.NieBaseGridDvojklik = True
@@ -65,11 +65,11 @@ Public Class GridKontrolaVE
         Select Case page.Name
             Case BXtraTabPageObrazky.Name
                 Dim oPanelPreObrazky = New PanelPreObrazky
-                UPanelGridKontrolaVE.oFwObrazkovyHelper = New ObrazkovyHelperKarty(Me.AplikaciaWin, UPanelGridKontrolaVE, Nothing, False, GetType(Data.tPolFS))
+                UPanelGridKontrolaVE.oFwObrazkovyHelper = New ObrazkovyHelperKarty(Me.AplikaciaWin, UPanelGridKontrolaVE, Nothing, False, GetType(ObneDor.EcoSun.Data.tPolFS))
 
                 page.AddUserControl(oPanelPreObrazky, Nothing)
                 UPanelGridKontrolaVE.oFwObrazkovyHelper.InitAsPanelObrazkov(oPanelPreObrazky, "Karty", "Katalogová karta", True, Me.AplikaciaWin.AplikaciaData.NastaveniaFw.Global.CestaPreObrazky,
-                                                                            CType(Me.AplikaciaData, ObneDor.SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.GlobalOasis.CestaPreEditorHTML, -1)
+                                                                            CType(Me.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.GlobalOasis.CestaPreEditorHTML, -1)
         End Select
     End Sub
     ''' <summary>
@@ -108,10 +108,10 @@ Public Class GridKontrolaVE
     ''' Releases the document: ZaradDoSkladu, clears Kategoria4 and marks EmailExp1 to be sent. The
     ''' caller must commit.
     ''' </summary>
-    Private Shared Sub VyradDokladZoSkladu(ByRef ldoklad As Data.tDokladVE)
+    Private Shared Sub VyradDokladZoSkladu(ByRef ldoklad As ObneDor.EcoSun.Data.tDokladVE)
         ldoklad.ZaradDoSkladu()
         ldoklad.Kategoria4 = Nothing
-        ldoklad.EmailExp1 = ObneDor.SelneRix.Data.eEmailExp1.Odoslat
+        ldoklad.EmailExp1 = ObneDor.EcoSun.Data.eEmailExp1.Odoslat
     End Sub
 
     Public Async Function NastavFocus(Optional ByVal PridajMnozstvo As Boolean = False) As Task(Of Boolean)
@@ -191,7 +191,7 @@ Public Class GridKontrolaVE
         lDoklad.DeepReload(False)
         ' With DajOtazku False (the Expedícia button) this check is skipped. NastavPocetBalikov
         ' still blocks incomplete scans when Baz is set. An empty collection passes All.
-        If DajOtazku AndAlso (Data.All(Of Data.tPolFS)(Function(x) x.Vydaj = x.MnozstvoScan) = False) Then
+        If DajOtazku AndAlso (Data.All(Of ObneDor.EcoSun.Data.tPolFS)(Function(x) x.Vydaj = x.MnozstvoScan) = False) Then
             Return False
         End If
         ' Scanned quantities must be committed first, because NastavPocetBalikov reloads the
@@ -213,11 +213,11 @@ Public Class GridKontrolaVE
         ' PrilohaPreDoklad is shared state. It is cleared first so that only an attachment set
         ' during this call is added after the unit of work closes.
         CalririoService.PrilohaPreDoklad = (String.Empty, String.Empty, String.Empty)
-        Dim List As New List(Of Data.tDokladVE)
+        Dim List As New List(Of ObneDor.EcoSun.Data.tDokladVE)
         If OidDoklad = Guid.Empty OrElse oAplikaciaWin?.AplikaciaData Is Nothing Then Return False
-        Dim ade As Data.AplikaciaDataSelnerix = CType(oAplikaciaWin.AplikaciaData, Data.AplikaciaDataSelnerix)
-        Using dUow = New Data.UnitOfWorkSelneRix(ade)
-            Dim ldoklad = dUow.FindObject(Of Data.tDokladVE)(CriteriaOperator.Parse("Oid=?", OidDoklad))
+        Dim ade As ObneDor.EcoSun.Data.AplikaciaDataEcosun = CType(oAplikaciaWin.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun)
+        Using dUow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(ade)
+            Dim ldoklad = dUow.FindObject(Of ObneDor.EcoSun.Data.tDokladVE)(CriteriaOperator.Parse("Oid=?", OidDoklad))
             If ldoklad Is Nothing Then Return False
             If ldoklad.ObjednanaPreprava Then
                 Info.Oznam($"Doklad {ldoklad.Cislo} priradený k objednávke {ldoklad.CisloExternejOBJ} už má objednanú prepravu.")
@@ -245,7 +245,7 @@ Public Class GridKontrolaVE
                     Dim prepravca = ldoklad.Doprava.Prepravca
                     ' Neurceny and Slovenska_posta cannot be ordered from here; only a message is
                     ' shown.
-                    If {ObneDor.SelneRix.Data.ePrepravca.Neurceny, ObneDor.SelneRix.Data.ePrepravca.Slovenska_posta}.Contains(prepravca) Then
+                    If {ObneDor.EcoSun.Data.ePrepravca.Neurceny, ObneDor.EcoSun.Data.ePrepravca.Slovenska_posta}.Contains(prepravca) Then
                         Info.Oznam($"Vybraná doprava ""{ldoklad.Doprava.Nazov}"" má nastavený nepodporovaný typ prepravy: ""{prepravca}""",
                                    $"Číslo externej obj: {ldoklad.CisloExternejOBJ}")
                     Else
@@ -255,10 +255,10 @@ Public Class GridKontrolaVE
                                        $"Priebeh spracovania:", True, Integer.MinValue, Integer.MaxValue)
                         List.Add(ldoklad)
                         Select Case prepravca
-                            Case ObneDor.SelneRix.Data.ePrepravca.DPD_SDS
+                            Case ObneDor.EcoSun.Data.ePrepravca.DPD_SDS
                                 Await SDS(List, ade, dUow)
 
-                            Case ObneDor.SelneRix.Data.ePrepravca.GLS
+                            Case ObneDor.EcoSun.Data.ePrepravca.GLS
                                 ' Without a GLS Connect path only a warning is listed and no label
                                 ' is printed.
                                 If dUow.AplikaciaDataSelneRix.Nastavenia.GlobalOasis.GLSConnectExe.IsEmpty Then
@@ -275,18 +275,18 @@ Public Class GridKontrolaVE
                                     End If
                                 End If
 
-                            Case ObneDor.SelneRix.Data.ePrepravca._123kuriercz
+                            Case ObneDor.EcoSun.Data.ePrepravca._123kuriercz
                                 Dim OZ As New Generovanie123kurier(ade, List, False)
                                 OZ.Generovat()
 
-                            Case ObneDor.SelneRix.Data.ePrepravca._123kurierskcz
+                            Case ObneDor.EcoSun.Data.ePrepravca._123kurierskcz
                                 Dim OZ As New Generovanie123kurier(ade, List, True)
                                 OZ.Generovat()
 
-                            Case ObneDor.SelneRix.Data.ePrepravca.tlacDoWebovejFaktury, ObneDor.SelneRix.Data.ePrepravca.vratane_cestovneho_podla_vahy
+                            Case ObneDor.EcoSun.Data.ePrepravca.tlacDoWebovejFaktury, ObneDor.EcoSun.Data.ePrepravca.vratane_cestovneho_podla_vahy
                                 If ade.SpolocneAppData.Baz Then
                                     VyradDokladZoSkladu(ldoklad)
-                                    If prepravca = ObneDor.SelneRix.Data.ePrepravca.vratane_cestovneho_podla_vahy Then ldoklad.TopTransPoslane = True
+                                    If prepravca = ObneDor.EcoSun.Data.ePrepravca.vratane_cestovneho_podla_vahy Then ldoklad.TopTransPoslane = True
                                     dUow.CommitChanges()
                                     Info.ListRiadokPridat(DevExpress.XtraEditors.DXErrorProvider.ErrorType.Information,
                                                           "Doklad je pripravený k odberu",
@@ -294,21 +294,21 @@ Public Class GridKontrolaVE
 
                                 End If
 
-                            Case ObneDor.SelneRix.Data.ePrepravca.DPD
+                            Case ObneDor.EcoSun.Data.ePrepravca.DPD
                                 Dim d = New GenerovanieDPD(ade, List)
                                 d.Generovat()
 
-                            Case ObneDor.SelneRix.Data.ePrepravca.Packeta
+                            Case ObneDor.EcoSun.Data.ePrepravca.Packeta
                                 Await Packeta(List, ade, dUow)
 
-                            Case ObneDor.SelneRix.Data.ePrepravca.CalririoKurier
+                            Case ObneDor.EcoSun.Data.ePrepravca.CalririoKurier
                                 Await CalririoKurierAsync(ldoklad, ade, dUow)
                         End Select
 
                         ' DPD_SDS is excluded because SDS already releases its documents from
                         ' stock. In every other case a failed or skipped order leaves the progress
                         ' list open for the user.
-                        If ade.SpolocneAppData.Baz AndAlso ldoklad.ObjednanaPreprava AndAlso Not prepravca = ObneDor.SelneRix.Data.ePrepravca.DPD_SDS Then
+                        If ade.SpolocneAppData.Baz AndAlso ldoklad.ObjednanaPreprava AndAlso Not prepravca = ObneDor.EcoSun.Data.ePrepravca.DPD_SDS Then
                             VyradDokladZoSkladu(ldoklad)
                             dUow.CommitChanges()
                             Info.ListKoniec()
@@ -329,8 +329,8 @@ Public Class GridKontrolaVE
         End Using
         ' The attachment is added in a fresh unit of work, after the one above is disposed.
         If CalririoService.PrilohaPreDoklad.Item1 <> String.Empty Then
-            Using dUow = New Data.UnitOfWorkSelneRix(ade)
-                Dim ldoklad = dUow.FindObject(Of Data.tDokladVE)(CriteriaOperator.Parse("Oid=?", OidDoklad))
+            Using dUow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(ade)
+                Dim ldoklad = dUow.FindObject(Of ObneDor.EcoSun.Data.tDokladVE)(CriteriaOperator.Parse("Oid=?", OidDoklad))
                 With CalririoService.PrilohaPreDoklad : CalririoService.PridajDokladuPrilohu(ade, ldoklad, .Item1, .Item2, .Item3) : End With
                 dUow.CommitChanges()
             End Using
@@ -340,17 +340,17 @@ Public Class GridKontrolaVE
     End Function
 
 
-    Private Shared Async Function CalririoKurierAsync(ldoklad As Data.tDokladVE, aDE As Data.AplikaciaDataSelnerix, uow As Data.UnitOfWorkSelneRix) As Task(Of Boolean)
+    Private Shared Async Function CalririoKurierAsync(ldoklad As ObneDor.EcoSun.Data.tDokladVE, aDE As ObneDor.EcoSun.Data.AplikaciaDataEcosun, uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun) As Task(Of Boolean)
         Dim Calririo As CalririoService = Nothing
         If aDE.SpolocneAppDataSelneRix.GLS Then 'ak je multiskladovost GLS aktivovana, tak ju vyuziva aj ChOK
             Dim count = ldoklad?.Polozky?.Count
             If count > 0 Then
                 ' With GLS multi-warehouse on, the API key comes from the warehouse of the first
                 ' line only.
-                Dim calririoApi = CType(CType(ldoklad, Data.tDokladFS).Polozky(0), Data.tPolFS).SkladKarta?.Sklad?.CalririoAPIKey
+                Dim calririoApi = CType(CType(ldoklad, ObneDor.EcoSun.Data.tDokladFS).Polozky(0), ObneDor.EcoSun.Data.tPolFS).SkladKarta?.Sklad?.CalririoAPIKey
                 ' The flag passed is True only when the first line's warehouse exists and has
                 ' CalririoUseDemoUrl set.
-                Dim produkcne = If(CType(CType(ldoklad, Data.tDokladFS).Polozky(0), Data.tPolFS).SkladKarta?.Sklad Is Nothing OrElse Not If(CType(CType(ldoklad, Data.tDokladFS).Polozky(0), Data.tPolFS).SkladKarta?.Sklad.CalririoUseDemoUrl, False), 0, 1) <> 0
+                Dim produkcne = If(CType(CType(ldoklad, ObneDor.EcoSun.Data.tDokladFS).Polozky(0), ObneDor.EcoSun.Data.tPolFS).SkladKarta?.Sklad Is Nothing OrElse Not If(CType(CType(ldoklad, ObneDor.EcoSun.Data.tDokladFS).Polozky(0), ObneDor.EcoSun.Data.tPolFS).SkladKarta?.Sklad.CalririoUseDemoUrl, False), 0, 1) <> 0
                 Calririo = New CalririoService(aDE, calririoApi, produkcne)
             End If
         Else
@@ -374,7 +374,7 @@ Public Class GridKontrolaVE
         Return True
     End Function
 
-    Private Shared Async Function SDS(List As List(Of Data.tDokladVE), ADE As Data.AplikaciaDataSelnerix, dUow As Data.UnitOfWorkSelneRix) As Task(Of Boolean)
+    Private Shared Async Function SDS(List As List(Of ObneDor.EcoSun.Data.tDokladVE), ADE As ObneDor.EcoSun.Data.AplikaciaDataEcosun, dUow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun) As Task(Of Boolean)
         Dim sdsService = New SdsService(ADE)
         If sdsService.CanExecute Then
             ' On failure, or when the service cannot run, nothing is committed and False is
@@ -395,7 +395,7 @@ Public Class GridKontrolaVE
         Return False
     End Function
 
-    Private Shared Async Function Packeta(List As List(Of Data.tDokladVE), ADE As Data.AplikaciaDataSelnerix, dUow As Data.UnitOfWorkSelneRix) As Task(Of Boolean)
+    Private Shared Async Function Packeta(List As List(Of ObneDor.EcoSun.Data.tDokladVE), ADE As ObneDor.EcoSun.Data.AplikaciaDataEcosun, dUow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun) As Task(Of Boolean)
         Dim sds = New PacketaService(ADE)
         If sds.CanExecute Then
             ' The result of CreatePackages is ignored. Changes are committed and True is returned

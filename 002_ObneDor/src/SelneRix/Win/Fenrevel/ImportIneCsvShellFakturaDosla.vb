@@ -18,7 +18,7 @@ Public Class ImportIneCsvShellFakturaDosla
     Dim lObjektImportu As Fw.Data.XPObjectObneDor
     Dim ParZatazenkaP As String
     Dim ZatazenkyCisla As Long
-    Dim llDruhUctDokladu As SelneRix.Data.tDruhUctDokladu
+    Dim llDruhUctDokladu As ObneDor.EcoSun.Data.tDruhUctDokladu
     Dim ppTextNavrat As String = ""
     Public Sub New()
         InitializeComponent()
@@ -36,24 +36,24 @@ Public Class ImportIneCsvShellFakturaDosla
         End If
 
         InitValues()
-        Dim Uow As New SelneRix.Data.UnitOfWorkSelneRix(AplikaciaData)
+        Dim Uow As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(AplikaciaData)
         ' The default folder is ZatazenkaCesta from the GlobalOasis settings with "\out" appended.
         Me.BButtonEditAdresar.Text = Uow.AplikaciaDataSelneRix.Nastavenia.GlobalOasis.ZatazenkaCesta & "\out"
     End Sub
 
     Private Sub InitValues()
-        Dim Uow As New SelneRix.Data.UnitOfWorkSelneRix(AplikaciaData)
+        Dim Uow As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(AplikaciaData)
 
         'BLookUpEditTypDokladu
         Dim cMojeDokladyCrit As String = "TypPohybu.Kod = 100"
         ' Only document types with TypPohybu.Kod 100 are offered.
-        Dim lDokladTyp As Fw.Data.XPCollectionSun = New Fw.Data.XPCollectionSun(Uow, GetType(SelneRix.Data.tDokladTyp), DevExpress.Data.Filtering.CriteriaOperator.Parse(cMojeDokladyCrit))
+        Dim lDokladTyp As Fw.Data.XPCollectionSun = New Fw.Data.XPCollectionSun(Uow, GetType(ObneDor.EcoSun.Data.tDokladTyp), DevExpress.Data.Filtering.CriteriaOperator.Parse(cMojeDokladyCrit))
         Fw.Win.SpolFun.BindXpoLookup(BLookUpEditTypDokladu, propertyNameCode:="Kod", xpoCollectionSource:=lDokladTyp, propertyNameID:="Oid", columnsToDisplay:={"Kod", "Nazov"})
 
         'BLookUpEditDodavatel
         Dim lcrit As String = "Neplatny = False"
         ' Suppliers are limited to organizations not flagged Neplatny.
-        Dim lSklCollection As Fw.Data.XPCollectionSun = New Fw.Data.XPCollectionSun(Uow, GetType(SelneRix.Data.tOrganizacia), DevExpress.Data.Filtering.CriteriaOperator.Parse(lcrit))
+        Dim lSklCollection As Fw.Data.XPCollectionSun = New Fw.Data.XPCollectionSun(Uow, GetType(ObneDor.EcoSun.Data.tOrganizacia), DevExpress.Data.Filtering.CriteriaOperator.Parse(lcrit))
         Fw.Win.SpolFun.BindXpoLookup(BLookUpEditDodavatel, propertyNameCode:="Nazov", xpoCollectionSource:=lSklCollection, propertyNameID:="Oid", columnsToDisplay:={"ICO", "Nazov"})
     End Sub
     Private Function Validator() As Boolean
@@ -190,10 +190,10 @@ Public Class ImportIneCsvShellFakturaDosla
         ' Roztriedenie dat a vytvaranie objektov FA.
         Fw.Win.AplikaciaWin.AktualizujProgress(pSubor.FullName, String.Empty, lPocetRiadkov.ToString, nProgres:=-1, zobrazProgBar:=True, zobrazCancelButton:=False)
 
-        Dim Uow As New SelneRix.Data.UnitOfWorkSelneRix(AplikaciaData)
-        Dim Hlavicka As SelneRix.Data.tDokladPE = Nothing
-        Dim Pol As SelneRix.Data.tPolFS = Nothing
-        Dim SaldoPol As SelneRix.Data.tSaldoPol = Nothing
+        Dim Uow As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(AplikaciaData)
+        Dim Hlavicka As ObneDor.EcoSun.Data.tDokladPE = Nothing
+        Dim Pol As ObneDor.EcoSun.Data.tPolFS = Nothing
+        Dim SaldoPol As ObneDor.EcoSun.Data.tSaldoPol = Nothing
 
         Dim cisloOP As String = ""
         Dim StrDPH As String = ""
@@ -324,10 +324,10 @@ Public Class ImportIneCsvShellFakturaDosla
         ' Roztriedenie dat a vytvaranie objektov FA.
 
 
-        Dim mySession As New SelneRix.Data.UnitOfWorkSelneRix(AplikaciaData)
-        Dim mydok As SelneRix.Data.tDokladPE = Nothing
-        Dim Pol As SelneRix.Data.tPolFS = Nothing
-        Dim SaldoPol As SelneRix.Data.tSaldoPol = Nothing
+        Dim mySession As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(AplikaciaData)
+        Dim mydok As ObneDor.EcoSun.Data.tDokladPE = Nothing
+        Dim Pol As ObneDor.EcoSun.Data.tPolFS = Nothing
+        Dim SaldoPol As ObneDor.EcoSun.Data.tSaldoPol = Nothing
 
         Dim cisloOP As String = ""
         Dim StrDPH As String = ""
@@ -442,10 +442,10 @@ Public Class ImportIneCsvShellFakturaDosla
         ' Roztriedenie dat a vytvaranie objektov FA.
 
 
-        Dim mySession As New SelneRix.Data.UnitOfWorkSelneRix(AplikaciaData)
-        Dim mydok As SelneRix.Data.tDokladPE = Nothing
-        Dim Pol As SelneRix.Data.tPolFS = Nothing
-        Dim SaldoPol As SelneRix.Data.tSaldoPol = Nothing
+        Dim mySession As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(AplikaciaData)
+        Dim mydok As ObneDor.EcoSun.Data.tDokladPE = Nothing
+        Dim Pol As ObneDor.EcoSun.Data.tPolFS = Nothing
+        Dim SaldoPol As ObneDor.EcoSun.Data.tSaldoPol = Nothing
 
         Dim cisloOP As String = ""
         Dim StrDPH As String = ""
@@ -560,7 +560,7 @@ Public Class ImportIneCsvShellFakturaDosla
         Return lReturn
     End Function
 
-    Private Function VytvorHlavickuCSV(Uow As SelneRix.Data.UnitOfWorkSelneRix, pSuborMeno As String, pRiadok As String) As tDokladPE
+    Private Function VytvorHlavickuCSV(Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun, pSuborMeno As String, pRiadok As String) As tDokladPE
         Dim lReturn As tDokladPE = Nothing
 
         lReturn = Uow.FindObject(Of tDokladPE)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? ", "CisloExternejOBJ"), pRiadok.Split(";")(44)))
@@ -618,7 +618,7 @@ Public Class ImportIneCsvShellFakturaDosla
         Return lReturn
     End Function
 
-    Private Function VytvorHlavickuXLSX(Uow As SelneRix.Data.UnitOfWorkSelneRix, pSuborMeno As String, lList As Worksheet, iRiadok As Integer) As tDokladPE
+    Private Function VytvorHlavickuXLSX(Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun, pSuborMeno As String, lList As Worksheet, iRiadok As Integer) As tDokladPE
         Dim lReturn As tDokladPE = Nothing
 
         lReturn = Uow.FindObject(Of tDokladPE)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? ", "CisloExternejOBJ"), lList.GetCellValue(44, iRiadok).TextValue))
@@ -673,7 +673,7 @@ Public Class ImportIneCsvShellFakturaDosla
 
         Return lReturn
     End Function
-    Private Function VytvorHlavickuXLSX1(Uow As SelneRix.Data.UnitOfWorkSelneRix, pSuborMeno As String, lList As Worksheet, iRiadok As Integer) As tDokladPE
+    Private Function VytvorHlavickuXLSX1(Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun, pSuborMeno As String, lList As Worksheet, iRiadok As Integer) As tDokladPE
         Dim lReturn As tDokladPE = Nothing
 
         ' Only documents with ZauctFa False are reused here.
@@ -740,7 +740,7 @@ Public Class ImportIneCsvShellFakturaDosla
 
         Return lReturn
     End Function
-    Private Function VytvorPolozkuCSV(Uow As SelneRix.Data.UnitOfWorkSelneRix, pRiadok As String, OasisHlavicka As SelneRix.Data.tDokladPE, PHM_DPH As String, SumaFa As Decimal) As tPolFS
+    Private Function VytvorPolozkuCSV(Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun, pRiadok As String, OasisHlavicka As ObneDor.EcoSun.Data.tDokladPE, PHM_DPH As String, SumaFa As Decimal) As tPolFS
         Dim iCislo = "00"
         'vytvorenie polozky faktury
         Dim SkladKarta As tKarta = Nothing
@@ -750,8 +750,8 @@ Public Class ImportIneCsvShellFakturaDosla
         Dim contiSklad As tSklad
         Dim StrSuma As String = ""
         ' Both lookups use warehouse "00", the one named on the form label.
-        contiSklad = Uow.FindObject(Of SelneRix.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), iCislo))
-        If contiSklad Is Nothing Then contiSklad = Uow.FindObject(Of SelneRix.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), "00"))
+        contiSklad = Uow.FindObject(Of ObneDor.EcoSun.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), iCislo))
+        If contiSklad Is Nothing Then contiSklad = Uow.FindObject(Of ObneDor.EcoSun.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), "00"))
 
         If PHM_DPH = "PHM" Then
             strCisloKatalog = pRiadok.Split(";")(19).Trim & ","
@@ -831,7 +831,7 @@ Public Class ImportIneCsvShellFakturaDosla
 
         Return Pol
     End Function
-    Private Function VytvorPolozkuXLSX(Uow As SelneRix.Data.UnitOfWorkSelneRix, lLIst As Worksheet, OasisHlavicka As SelneRix.Data.tDokladPE, PHM_DPH As String, SumaFa As Decimal, iRiadok As Integer) As tPolFS
+    Private Function VytvorPolozkuXLSX(Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun, lLIst As Worksheet, OasisHlavicka As ObneDor.EcoSun.Data.tDokladPE, PHM_DPH As String, SumaFa As Decimal, iRiadok As Integer) As tPolFS
         Dim iCislo = "00"
         'vytvorenie polozky faktury
         Dim SkladKarta As tKarta = Nothing
@@ -841,8 +841,8 @@ Public Class ImportIneCsvShellFakturaDosla
         Dim contiSklad As tSklad
         Dim strPHM_DPH As String = ""
         Dim strSuma As String = ""
-        contiSklad = Uow.FindObject(Of SelneRix.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), iCislo))
-        If contiSklad Is Nothing Then contiSklad = Uow.FindObject(Of SelneRix.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), "00"))
+        contiSklad = Uow.FindObject(Of ObneDor.EcoSun.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), iCislo))
+        If contiSklad Is Nothing Then contiSklad = Uow.FindObject(Of ObneDor.EcoSun.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), "00"))
 
         If PHM_DPH = "PHM" Then
             strCisloKatalog = lLIst.GetCellValue(19, iRiadok).TextValue.Trim & ","
@@ -925,7 +925,7 @@ Public Class ImportIneCsvShellFakturaDosla
 
         Return Pol
     End Function
-    Private Function VytvorPolozkuXLSX1(Uow As SelneRix.Data.UnitOfWorkSelneRix, lLIst As Worksheet, OasisHlavicka As SelneRix.Data.tDokladPE, PHM_DPH As String, SumaFa As Decimal, iRiadok As Integer) As tPolFS
+    Private Function VytvorPolozkuXLSX1(Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun, lLIst As Worksheet, OasisHlavicka As ObneDor.EcoSun.Data.tDokladPE, PHM_DPH As String, SumaFa As Decimal, iRiadok As Integer) As tPolFS
         Dim iCislo = "00"
         'vytvorenie polozky faktury
         Dim SkladKarta As tKarta = Nothing
@@ -936,8 +936,8 @@ Public Class ImportIneCsvShellFakturaDosla
         Dim strPHM_DPH As String = ""
         Dim strSuma As String = ""
         Dim tt As String = ""
-        contiSklad = Uow.FindObject(Of SelneRix.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), iCislo))
-        If contiSklad Is Nothing Then contiSklad = Uow.FindObject(Of SelneRix.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), "00"))
+        contiSklad = Uow.FindObject(Of ObneDor.EcoSun.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), iCislo))
+        If contiSklad Is Nothing Then contiSklad = Uow.FindObject(Of ObneDor.EcoSun.Data.tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}= ? ", "Cislo"), "00"))
 
         If PHM_DPH = "PHM" Then
             strCisloKatalog = lLIst.GetCellValue(19, iRiadok).TextValue.Trim & ","
@@ -1090,21 +1090,21 @@ Public Class ImportIneCsvShellFakturaDosla
     ''' catalog is found by Cislo, or created with iCislo as its number, name and catalog number,
     ''' the base VAT rate and unit strMJ; the unit is created if missing.
     ''' </summary>
-    Private Function ZalozKartu(pRiadok As String, Uow As SelneRix.Data.UnitOfWorkSelneRix, iCislo As String, contiSklad As SelneRix.Data.tSklad, strMJ As String) As SelneRix.Data.tKarta
+    Private Function ZalozKartu(pRiadok As String, Uow As ObneDor.EcoSun.Data.UnitOfWorkEcoSun, iCislo As String, contiSklad As ObneDor.EcoSun.Data.tSklad, strMJ As String) As ObneDor.EcoSun.Data.tKarta
         Dim GUID As New Guid
-        Dim dbUow As New SelneRix.Data.UnitOfWorkSelneRix(Uow.AplikaciaData)
+        Dim dbUow As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(Uow.AplikaciaData)
         Try
-            Dim KatalogoveCisloKatalog As SelneRix.Data.tKatalog
-            Dim Karta As SelneRix.Data.tKarta
-            KatalogoveCisloKatalog = dbUow.FindObject(Of SelneRix.Data.tKatalog)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? ", "Cislo"), iCislo))
+            Dim KatalogoveCisloKatalog As ObneDor.EcoSun.Data.tKatalog
+            Dim Karta As ObneDor.EcoSun.Data.tKarta
+            KatalogoveCisloKatalog = dbUow.FindObject(Of ObneDor.EcoSun.Data.tKatalog)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? ", "Cislo"), iCislo))
             If KatalogoveCisloKatalog Is Nothing Then
-                KatalogoveCisloKatalog = New SelneRix.Data.tKatalog(dbUow)
+                KatalogoveCisloKatalog = New ObneDor.EcoSun.Data.tKatalog(dbUow)
                 KatalogoveCisloKatalog.Cislo = iCislo
                 KatalogoveCisloKatalog.Nazov = iCislo
                 KatalogoveCisloKatalog.KatalogoveCislo = iCislo
 
-                KatalogoveCisloKatalog.DphSadzba = dbUow.FindObject(Of SelneRix.Data.tDphSadzba)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?", "Percento"), Uow.AplikaciaDataSelneRix.ZakladnaSadzbaDPH))
-                Dim MJ As tMJ = dbUow.FindObject(Of SelneRix.Data.tMJ)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?", "Kod"), strMJ))
+                KatalogoveCisloKatalog.DphSadzba = dbUow.FindObject(Of ObneDor.EcoSun.Data.tDphSadzba)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?", "Percento"), Uow.AplikaciaDataSelneRix.ZakladnaSadzbaDPH))
+                Dim MJ As tMJ = dbUow.FindObject(Of ObneDor.EcoSun.Data.tMJ)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?", "Kod"), strMJ))
                 If MJ Is Nothing Then
                     MJ = New tMJ(dbUow)
                     MJ.Kod = strMJ
@@ -1112,13 +1112,13 @@ Public Class ImportIneCsvShellFakturaDosla
                 KatalogoveCisloKatalog.MJ = MJ
             End If
 
-            Karta = New SelneRix.Data.tKartaSkladova(dbUow)
+            Karta = New ObneDor.EcoSun.Data.tKartaSkladova(dbUow)
             Karta.Typ = SelneRix.Data.eTypKarty.Nezaradene
             Karta.Katalog = KatalogoveCisloKatalog
             ' The warehouse is reloaded into dbUow because XPO objects cannot be referenced across
             ' sessions. For the same reason, the card is returned through the caller's unit of
             ' work.
-            Karta.Sklad = dbUow.GetObjectByOid(Of SelneRix.Data.tSklad)(contiSklad)
+            Karta.Sklad = dbUow.GetObjectByOid(Of ObneDor.EcoSun.Data.tSklad)(contiSklad)
             dbUow.CommitChanges()
             GUID = Karta.Oid
 
@@ -1126,7 +1126,7 @@ Public Class ImportIneCsvShellFakturaDosla
             If Not dbUow Is Nothing Then dbUow.Dispose()
         End Try
 
-        Return Uow.GetObjectByKey(Of SelneRix.Data.tKarta)(GUID)
+        Return Uow.GetObjectByKey(Of ObneDor.EcoSun.Data.tKarta)(GUID)
 
     End Function
 

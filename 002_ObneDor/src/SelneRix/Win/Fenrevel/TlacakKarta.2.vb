@@ -12,13 +12,12 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class TlacakKarta
     Inherits TlacakSelneRix
 
 
 #Region "Privatne premenne"
-    Private obdobiaTable As DataTable
 
 #End Region
 

@@ -21,7 +21,7 @@ Partial Class BjSkenovanieMsgBoxOznam
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.BLayoutControlMain = New ObneDor.Fw.Win.bLayoutControl()
-        Me.ucLKKOK = New ObneDor.SelneRix.Win.Fenrevel.ucBarControlLowLevelKeyboard()
+        Me.ucLKKOK = New ObneDor.EcoSun.Win.ucBarControlLowLevelKeyboard()
         Me.Root = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.BLayoutControlItemLLKKoniec = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.EmptySpaceItem1 = New DevExpress.XtraLayout.EmptySpaceItem()
@@ -134,7 +134,7 @@ Partial Class BjSkenovanieMsgBoxOznam
     End Sub
     Friend WithEvents BLayoutControlMain As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents Root As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents ucLKKOK As ObneDor.SelneRix.Win.Fenrevel.ucBarControlLowLevelKeyboard
+    Friend WithEvents ucLKKOK As ObneDor.EcoSun.Win.ucBarControlLowLevelKeyboard
     Friend WithEvents BLayoutControlItemLLKKoniec As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
@@ -162,7 +162,7 @@ Partial Class BjSkenovanieChyby
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.ucLKKZrusit = New ObneDor.SelneRix.Win.Fenrevel.ucBarControlLowLevelKeyboard()
+        Me.ucLKKZrusit = New ObneDor.EcoSun.Win.ucBarControlLowLevelKeyboard()
         Me.SuspendLayout()
         '
         'ucLKKZrusit

@@ -14,12 +14,11 @@ Imports DevExpress.Utils.Menu
 Imports DevExpress.XtraGrid.Menu
 Imports ObneDor.SelneRix.Data
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 
     Partial Public Class uPanelGridKarta
         Inherits uPanelGrid
 
-        Public WithEvents PomObjPreGridSkladoveKarty As OdkladaciObjektKariet
 
         Public Sub VynulujPLU()
 
@@ -367,7 +366,6 @@ Namespace SelneRix.Win.Fenrevel
 
         End Sub
 
-        Private EditFormOriginal As Type
 
         Private Sub ZadajEAN()
 

@@ -15,12 +15,10 @@ Imports DevExpress.Utils.Menu
 Imports DevExpress.XtraBars
 Imports System.Linq
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridPol
     Inherits ObneDor.Fw.Win.uPanelGrid
 
-    Friend WithEvents BarButtonItemRalvevioExport As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents BarButtonItemRalvevioImport As DevExpress.XtraBars.BarButtonItem
 
     Private Sub BarButtonItemRalvevioExport_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemRalvevioExport.ItemClick
         ' A shortcut can fire ItemClick while the button is hidden, so the export runs only when

@@ -18,19 +18,14 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridVe
     Inherits uPanelGrid
     Implements iFiscalSelneRixForm
 
 #Region "Class data"
-    Public FaSkl As eFaSkl
 
-    Private RobimStornoDokladu As Boolean
-    Private RobimStornoDokladuMinRok As Boolean
-    Private EditDokladMinRok As tDokladVE
 
-    Friend WithEvents BarButtonItemDodakCezFiskal As DevExpress.XtraBars.BarButtonItem
 #End Region
 
 #Region "AUTOMaT"
@@ -75,7 +70,6 @@ Partial Public Class uPanelGridVe
 
 #End Region
 
-    Private WithEvents gs As GridSaldo
 
 #Region "Event pre Panel , ktore vyvolaju udalosti z grid-u"
 
@@ -143,8 +137,6 @@ Partial Public Class uPanelGridVe
     End Sub
 #End Region
 
-    Public styleConditionRozvozu As bStyleFormatConditionStatic
-    Public AktualnyDokladRozvozu As String
 
     Public Overrides Sub SetRowStyle()
         MyBase.SetRowStyle()

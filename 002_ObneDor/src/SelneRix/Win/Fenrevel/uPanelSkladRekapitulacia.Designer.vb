@@ -29,18 +29,18 @@ Partial Class uPanelSkladRekapitulacia
         Me.BComboBoxEditTypSumaru = New ObneDor.Fw.Win.bComboBoxEdit()
         Me.BLabel2 = New ObneDor.Fw.Win.bLabel()
         Me.BLabel1 = New ObneDor.Fw.Win.bLabel()
-        Me.GridReadOnlyDataMarza = New ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData()
-        Me.GridReadOnlyDataTrzby = New ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData()
-        Me.GridReadOnlyDataVydajPC = New ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData()
+        Me.GridReadOnlyDataMarza = New ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData()
+        Me.GridReadOnlyDataTrzby = New ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData()
+        Me.GridReadOnlyDataVydajPC = New ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData()
         Me.BLabelControl3 = New ObneDor.Fw.Win.bLabelControl()
         Me.BLabelControl2 = New ObneDor.Fw.Win.bLabelControl()
         Me.BLabelControl1 = New ObneDor.Fw.Win.bLabelControl()
-        Me.GridReadOnlyDataCelkomVydaj = New ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData()
-        Me.GridReadOnlyDataCelkom = New ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData()
+        Me.GridReadOnlyDataCelkomVydaj = New ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData()
+        Me.GridReadOnlyDataCelkom = New ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData()
         Me.SeparatorControl1 = New DevExpress.XtraEditors.SeparatorControl()
-        Me.GridReadOnlyDataVydaj = New ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData()
-        Me.GridReadOnlyDataPrijem = New ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData()
-        Me.GridReadOnlyDataStav = New ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData()
+        Me.GridReadOnlyDataVydaj = New ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData()
+        Me.GridReadOnlyDataPrijem = New ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData()
+        Me.GridReadOnlyDataStav = New ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData()
         Me.BLookUpEditRok = New ObneDor.Fw.Win.bLookUpEdit()
         Me.BLookUpEditMesiac = New ObneDor.Fw.Win.bLookUpEdit()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
@@ -779,13 +779,13 @@ Partial Class uPanelSkladRekapitulacia
     Friend WithEvents BLookUpEditMesiac As ObneDor.Fw.Win.bLookUpEdit
     Friend WithEvents LayoutControlItemMesiac As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents GridReadOnlyDataStav As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataStav As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
     Friend WithEvents LayoutControlItemStav As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents GridReadOnlyDataPrijem As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataPrijem As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem5 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents GridReadOnlyDataVydaj As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataVydaj As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
     Friend WithEvents EmptySpaceItem6 As ObneDor.Fw.Win.bEmptySpaceItem
     Friend WithEvents EmptySpaceItem7 As ObneDor.Fw.Win.bEmptySpaceItem
     Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem
@@ -793,15 +793,15 @@ Partial Class uPanelSkladRekapitulacia
     Friend WithEvents EmptySpaceItem9 As ObneDor.Fw.Win.bEmptySpaceItem
     Friend WithEvents EmptySpaceItem10 As ObneDor.Fw.Win.bEmptySpaceItem
     Friend WithEvents LayoutControlItem4 As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents GridReadOnlyDataCelkomVydaj As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
-    Friend WithEvents GridReadOnlyDataCelkom As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataCelkomVydaj As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataCelkom As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
     Friend WithEvents LayoutControlItem5 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlItem6 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem8 As ObneDor.Fw.Win.bEmptySpaceItem
     Friend WithEvents EmptySpaceItem11 As ObneDor.Fw.Win.bEmptySpaceItem
-    Friend WithEvents GridReadOnlyDataMarza As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
-    Friend WithEvents GridReadOnlyDataTrzby As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
-    Friend WithEvents GridReadOnlyDataVydajPC As ObneDor.SelneRix.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataMarza As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataTrzby As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
+    Friend WithEvents GridReadOnlyDataVydajPC As ObneDor.EcoSun.Win.Fenrevel.GridReadOnlyData
     Friend WithEvents BLabelControl3 As ObneDor.Fw.Win.bLabelControl
     Friend WithEvents BLabelControl2 As ObneDor.Fw.Win.bLabelControl
     Friend WithEvents BLabelControl1 As ObneDor.Fw.Win.bLabelControl
