@@ -2,7 +2,7 @@ Imports ObneDor.Fw.Win
 
 Namespace EcoSun.Win.Vtz
 Partial Class EditElektricke
-    Inherits EcoSun.Win.EditZariadenieBase
+    Inherits EcoSun.Win.Vtz.EditZariadenieBase
 
 End Class
 End Namespace

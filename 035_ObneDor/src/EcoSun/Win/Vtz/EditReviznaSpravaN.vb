@@ -314,7 +314,7 @@ Public Class EditReviznaSpravaN
     ''' to electrical devices that have a type and the first box set.
     ''' </summary>
     Public Sub UrobKolekciuTextReviz(ByVal druhVtz As EnumDruhVTZ, ByVal eTez As EnumTypCiselnika, ByVal skupina As tCisKategoriaReviznejSpravy, ByVal druhPrehliadky As tDruhPrehliadky,
-                                         ByVal sortProp As SortProperty, Optional druhTextu As EnumDruhTextu = EnumDruhTextu.Text)
+                                         ByVal sortProp As SortProperty, Optional druhTextu As EnumDruhTextu = EnumDruhTextu.Hlavicka_Uvod)
         Dim vParametricke = False
         If druhVtz = EnumDruhVTZ.Elektrické Then
             If DataSpolFun.MaHodnotu(eTez) Then vParametricke = True

@@ -44,6 +44,6 @@ Partial Public Class TechParamZdvihacieVTZ
     ''' Code outside the class cannot subscribe. Handlers must match the signature of
     ''' ZmenaTypuViazaciehoProstriedkuEventHandler.
     ''' </summary>
-    Private Event ZmenaTypuViazaciehoProstriedku As ZmenaTypuViazaciehoProstriedkuEventHandler
+    Public Event ZmenaTypuViazaciehoProstriedku As ZmenaTypuViazaciehoProstriedkuEventHandler
 End Class
 End Namespace

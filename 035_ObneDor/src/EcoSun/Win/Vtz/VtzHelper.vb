@@ -7,17 +7,17 @@ Public Class VtzHelper
         ' Filled on the first call. The position of each entry is its report index, so add new
         ' entries only at the end to keep existing indexes.
         If ListEnumVtzText.Count = 0 Then
-            ListEnumVtzText.Add(EnumDruhTextu.PW_Tadrozmeru)
-            ListEnumVtzText.Add(EnumDruhTextu.PW_Kontrola_po_oprave)
-            ListEnumVtzText.Add(EnumDruhTextu.PW_Uverejnit_na_WEB)
-            ListEnumVtzText.Add(EnumDruhTextu.PW_Zamietla_nesuhlasim)
-            ListEnumVtzText.Add(EnumDruhTextu.PW_Oznam_vznik)
-            ListEnumVtzText.Add(EnumDruhTextu.PW_Oznam_ts_zmena)
-            ListEnumVtzText.Add(EnumDruhTextu.PW_Oznam_vyradenie)
-            ListEnumVtzText.Add(EnumDruhTextu.PW_Oznam_presun)
-            ListEnumVtzText.Add(EnumDruhTextu.PW_Oznam_ostatne)
-            ListEnumVtzText.Add(EnumDruhTextu.PW_Tkt_Odovzdavaci)
-            ListEnumVtzText.Add(EnumDruhTextu.PW_Tkt_Vratenie)
+            ListEnumVtzText.Add(EnumDruhTextu.Hlavicka_Uvod)
+            ListEnumVtzText.Add(EnumDruhTextu.Kapitola1_PopisZariadenia)
+            ListEnumVtzText.Add(EnumDruhTextu.Kapitola2_RozsahSkusky)
+            ListEnumVtzText.Add(EnumDruhTextu.Kapitola3_TechnickaDokumentacia)
+            ListEnumVtzText.Add(EnumDruhTextu.Kapitola4_Merania)
+            ListEnumVtzText.Add(EnumDruhTextu.Kapitola5_Nedostatky)
+            ListEnumVtzText.Add(EnumDruhTextu.Kapitola6_OdstranenieNedostatkov)
+            ListEnumVtzText.Add(EnumDruhTextu.Kapitola7_PredchadzajuceNedostatky)
+            ListEnumVtzText.Add(EnumDruhTextu.Kapitola8_NasledujucePrehliadky)
+            ListEnumVtzText.Add(EnumDruhTextu.Zaver)
+            ListEnumVtzText.Add(EnumDruhTextu.FinalnaSprava)
         End If
 
         ' Indexes past the end fall back to PW_Tadrozmeru. A negative index also passes this test,
@@ -26,7 +26,7 @@ Public Class VtzHelper
             Return ListEnumVtzText(Index)
         End If
 
-        Return EnumDruhTextu.PW_Tadrozmeru
+        Return EnumDruhTextu.Hlavicka_Uvod
 
     End Function
 
