@@ -23,7 +23,7 @@ End Class
 
 
 
-Public MustInherit Class TlacakObjekt
+Partial Public MustInherit Class TlacakObjekt
 
     ''' <summary>
     ''' Negative, so pridajRiadokOblubene builds it as a group header rather than a copied report.

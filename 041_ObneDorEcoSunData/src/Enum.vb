@@ -59,6 +59,8 @@ Public Enum enumZavaznostNedostatku
     Bezpečný = 12
     NajdolezitejsieMalo = 13
     V = 14
+    ' s11 g035: the severity 035's EditKontrola gives a defect kind it creates (another version's name)
+    <System.ComponentModel.Browsable(False)> Nezaradeny = 15
 End Enum
 
 ''' <summary>

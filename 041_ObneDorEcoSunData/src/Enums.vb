@@ -44,6 +44,20 @@ Public Enum EnumTypCiselnika
     ElektrickyRozvadzac = 110
     RozvadzaceNN = 120
     DefiniciePrehliadokElektrickeVTZ = 130
+    ' s11 g035: names another version's 035 screens give (EditReviznaSprava/N, EditZariadenieVtz, EditVzorovyText, ...); hidden
+    <System.ComponentModel.Browsable(False)> UNDEFINED = 0
+    <System.ComponentModel.Browsable(False)> Elektroprivody = 140
+    <System.ComponentModel.Browsable(False)> Rozvadzace = 150
+    <System.ComponentModel.Browsable(False)> Vyhynute = 160
+    <System.ComponentModel.Browsable(False)> Nedefinovane = 170
+    <System.ComponentModel.Browsable(False)> Vytahy = 180
+    <System.ComponentModel.Browsable(False)> PobytovyPriestor = 190
+    <System.ComponentModel.Browsable(False)> MiestoVystupu = 200
+    <System.ComponentModel.Browsable(False)> ElektrickaPripojka = 210
+    <System.ComponentModel.Browsable(False)> Kvalifikacia = 220
+    <System.ComponentModel.Browsable(False)> ElektrickyRozvod70 = 230
+    <System.ComponentModel.Browsable(False)> RozvodneZariadenie = 240
+    <System.ComponentModel.Browsable(False)> Vtz_Elektro_Rozvadzac = 250
 End Enum
 
 Public Enum EnumPracovneMedium
@@ -237,6 +251,17 @@ Public Enum EnumDruhVTZ
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Všetky")> VSETKY = 100
     ' r5c: ImportExcelVTZ (014) names
     A_OSTATNE = 90
+    ' s11 g035: kinds another version's 035 screens name (ReviznaSprava, EditPrehliadka, EditDruhTechnickehoParametra); hidden
+    <System.ComponentModel.Browsable(False)> Undefined = 0
+    <System.ComponentModel.Browsable(False)> Casova_spinacia_hodiny = 101
+    <System.ComponentModel.Browsable(False)> Kotly = 102
+    <System.ComponentModel.Browsable(False)> Tlakove_nadoby_na_plyn = 103
+    <System.ComponentModel.Browsable(False)> Regaly = 104
+    <System.ComponentModel.Browsable(False)> Tlakove_nadoby_stabilne = 105
+    <System.ComponentModel.Browsable(False)> Plynove_zariadenia = 106
+    <System.ComponentModel.Browsable(False)> Vytahy = 107
+    <System.ComponentModel.Browsable(False)> Zdvihadla = 108
+    <System.ComponentModel.Browsable(False)> revizia_komina = 109
 End Enum
 
 ''' <summary>

@@ -179,7 +179,7 @@ Partial Class EditCisDefiniciaSkolenia
         Me.UPanelSkupinaSkoleni.filteringUIContext = Nothing
         Me.UPanelSkupinaSkoleni.FormatColumnsDict = Nothing
         Me.UPanelSkupinaSkoleni.GridID = Nothing
-        Me.UPanelSkupinaSkoleni.GridStatusBar = ObneDor.Fw.Win.GridSelStat.Zaporne
+        Me.UPanelSkupinaSkoleni.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Skryt
         Me.UPanelSkupinaSkoleni.IsLinqDatasource = False
         Me.UPanelSkupinaSkoleni.jePrezeraciMod = False
         Me.UPanelSkupinaSkoleni.LinqIFSource = Nothing
@@ -226,7 +226,7 @@ Partial Class EditCisDefiniciaSkolenia
         Me.UPanelDruhSkolenia.filteringUIContext = Nothing
         Me.UPanelDruhSkolenia.FormatColumnsDict = Nothing
         Me.UPanelDruhSkolenia.GridID = Nothing
-        Me.UPanelDruhSkolenia.GridStatusBar = ObneDor.Fw.Win.GridSelStat.Zaporne
+        Me.UPanelDruhSkolenia.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Skryt
         Me.UPanelDruhSkolenia.IsLinqDatasource = False
         Me.UPanelDruhSkolenia.jePrezeraciMod = False
         Me.UPanelDruhSkolenia.LinqIFSource = Nothing

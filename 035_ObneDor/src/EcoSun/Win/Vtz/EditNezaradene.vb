@@ -51,8 +51,8 @@ Partial Public Class EditNezaradene
     ''' call it only once EditObject and EditUnitOfWork exist.
     ''' </summary>
     Private Sub InitProperties()
-        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.CI
-        Me.oPomocnyObjekt = EnumDruhVTZ.CI
+        CType(EditObject, tZariadenie).DruhVtz = EnumDruhVTZ.Nezaradené
+        Me.oPomocnyObjekt = EnumDruhVTZ.Nezaradené
         BTextEditEvidencneCislo.Init(EditUnitOfWork, GetType(tVtzZariadenieNezaradene), tVtzZariadenieNezaradene.Fields.EvidencneCislo.PropertyName)
         '//Standartneho nastavenia properties control-u
         BindXpoTextEdit(Me.BTextEditEvidencneCislo, tVtzZariadenieNezaradene.Fields.EvidencneCislo.PropertyName)
@@ -79,7 +79,7 @@ Partial Public Class EditNezaradene
         BindXpoLookup(Me.BLookUpEditXnoUmiestnenie, tUmiestnenie.Fields.Popis.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tUmiestnenie)), "UmiestnenieObjekt!", tUmiestnenie.Fields.Popis.PropertyName)
         ' Only measurement kinds for CI are offered, matching the DruhVtz set on the record above;
         ' the group lookup below uses the same filter.
-        BindXpoLookup(Me.BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.CI)), CType(tVtzZariadenieNezaradene.Fields.DruhMerania, OperandProperty).PropertyName & "!", tDruhMerania.Fields.Nazov.PropertyName)
+        BindXpoLookup(Me.BLookUpEditXnoDruhMerania, tDruhMerania.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Nezaradené)), CType(tVtzZariadenieNezaradene.Fields.DruhMerania, OperandProperty).PropertyName & "!", tDruhMerania.Fields.Nazov.PropertyName)
         BindXpoLookup(Me.BLookUpEditXnoZodpovedny, tUzivatel.Fields.LoginMeno.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tUzivatel)), CType(tVtzZariadenieNezaradene.Fields.Technik, OperandProperty).PropertyName & "!", New String() {tUzivatel.Fields.LoginMeno.PropertyName, tUzivatel.Fields.Priezvisko.PropertyName, tUzivatel.Fields.Meno.PropertyName})
         BindXpoGridLookUp(Me.BGridLookUpEditXnoOrganizacia, tOrganizacia.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOrganizacia)), CType(tVtzZariadenieNezaradene.Fields.Organizacia, OperandProperty).PropertyName & "!", New String() {tOrganizacia.Fields.Nazov.PropertyName, CType(tOrganizacia.Fields.PostovaAdresa, OperandProperty).PropertyName})
         ' Visibility follows the CrmModulyPrevadzky setting; Load later hides the matching layout
@@ -94,7 +94,7 @@ Partial Public Class EditNezaradene
         BindXpoCheckEdit(Me.BCheckEditVyhovujeStavu, tVtzZariadenieNezaradene.Fields.VyhovujePrevadzke.PropertyName)
 
         ' skupina VTZ
-        Dim XpcollSkupinaVtz As XPCollectionSun = New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.CI))
+        Dim XpcollSkupinaVtz As XPCollectionSun = New XPCollectionSun(EditUnitOfWork, GetType(tSkupinaVtz), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Nezaradené))
         ' Only the property name comes from tVtzZariadenieElektricke's field, so the binding works
         ' only while that name matches the group property on tVtzZariadenieNezaradene.
         Me.BindXpoLookup(Me.BLookUpEditXnoSkupinaDruh, tSkupinaVtz.Fields.SkupinaKod.PropertyName, XpcollSkupinaVtz, CType(tVtzZariadenieElektricke.Fields.Skupina, OperandProperty).PropertyName & "!", New String() {tSkupinaVtz.Fields.SkupinaKod.PropertyName, tSkupinaVtz.Fields.SkupinaNazov.PropertyName})

@@ -365,7 +365,7 @@ Public Class EditPlynoveVTZ
 
             ' The connected-devices tab is hidden only for kind Elektrina_kotol, where the
             ' electric device kind field is shown instead.
-            If EditObjectZariadenie.DruhVtz = EnumDruhVTZ.Elektrina_kotol Then
+            If EditObjectZariadenie.DruhVtz = EnumDruhVTZ.Elektrické Then
                 LayoutControlGroupPripojeneZariadenia.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                 SubFormZariadenieVTZ1.LayoutControlItemDruhElektrickehoZariadenia.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             Else

@@ -317,7 +317,7 @@ Partial Public Class EditPrehliadka
         If EditObjectPrehliadka.Zariadenie IsNot Nothing Then
             ' The accessory groups are visible only for posuvne_prudy. When Zariadenie is Nothing
             ' their visibility is left as it was.
-            If EditObjectPrehliadka.Zariadenie.DruhVtz = EnumDruhVTZ.posuvne_prudy Then
+            If EditObjectPrehliadka.Zariadenie.DruhVtz = EnumDruhVTZ.Uzavery Then
                 Me.GroupPrislusenstvoPU1.Visibility = LayoutVisibility.Always
                 Me.GroupPrislusenstvoPU2.Visibility = LayoutVisibility.Always
             Else

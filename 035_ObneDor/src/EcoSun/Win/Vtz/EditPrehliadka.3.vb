@@ -342,8 +342,8 @@ Partial Public Class EditPrehliadka
 
     Private Sub BSimpleButtonUnlock_Click(sender As Object, e As EventArgs) Handles panelReviznaSprava.TlacidloUnlock
         ' Unlocking applies only to a report printed for filing. Other states are left unchanged.
-        If Me.EditObjectPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.VytlačenáNaZaEvidenciu Then
-            Me.EditObjectPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.PripravenáNaEditáciu
+        If Me.EditObjectPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
+            Me.EditObjectPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Otvorená
             Info.Vystraha("Revízna správa je sprístupnená pre editáciu !")
         End If
     End Sub

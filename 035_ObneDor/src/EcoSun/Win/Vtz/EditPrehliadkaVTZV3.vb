@@ -1025,8 +1025,8 @@ Public Class EditPrehliadkaVTZV3
 
         ' Only a signed finished report can be unlocked; in any other state nothing changes and no
         ' message appears.
-        If EditObjectPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.DokoncenaMaPodpis Then
-            EditObjectPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.VyvoleneSpatneOpravy
+        If EditObjectPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
+            EditObjectPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Otvorená
             Info.Vystraha("Revízna správa je sprístupnená pre editáciu !")
 
         End If

@@ -159,7 +159,7 @@ Public Class EditReviznaSprava
             Dim zatvoritBezUpdateRS As Boolean = False
             ' A cancelled or locked report is not reassembled from its chapters. The stored final
             ' Rtf or Docx is shown instead, in the Else branch below.
-            If lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Zrusena Or lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavreta Then
+            If lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Zmazaná Or lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
                 zatvoritBezUpdateRS = True
             End If
 
@@ -231,7 +231,7 @@ Public Class EditReviznaSprava
                     If j = 0 Or lColumnName <> "Uvod" Then
                         ' These files are written even for a cancelled or locked report, because
                         ' Save, Lock and Refresh load them from disk.
-                        lTextInstance.Document.SaveDocument(Path.Combine(LayNew.Cesta, j & "_" & lColumnName & "_RevSprava.rtf"), DocumentFormat.Rtf)
+                        lTextInstance.Document.SaveDocument(Path.Combine(LayNew.Cesta, j & "_" & lColumnName & "_RevSprava.rtf"), DevExpress.XtraRichEdit.DocumentFormat.Rtf)
                     End If
                 Next
             Next
@@ -631,15 +631,15 @@ Public Class EditReviznaSprava
             lRSKapitola.SetMemberValue("Rtf", richEditExterny.Document.GetRtfText(richEditExterny.Document.CreateRange(0, richEditExterny.Document.Range.End.ToInt)))
             lRSKapitola.SetMemberValue("Text", richEditExterny.Document.GetText(richEditExterny.Document.CreateRange(0, richEditExterny.Document.Range.End.ToInt)))
             For i As Integer = 0 To Me.UPanelTabReviznaSprava1.BXtraTabControl1.TabPages.Count - 2
-                richEdit.Document.LoadDocument(Path.Combine(LayNew.Cesta, "0_" & VtzHelper.GetColumnNameOfRS(i) & "_RevSprava.rtf"), DocumentFormat.Rtf)
+                richEdit.Document.LoadDocument(Path.Combine(LayNew.Cesta, "0_" & VtzHelper.GetColumnNameOfRS(i) & "_RevSprava.rtf"), DevExpress.XtraRichEdit.DocumentFormat.Rtf)
                 lRSKapitola.SetMemberValue(VtzHelper.GetColumnNameOfRS(i), richEdit.Document.GetRtfText(richEdit.Document.CreateRange(0, richEdit.Document.Range.End.ToInt)))
             Next
             ' Restores the tab the user was on after switching to the final tab to read it.
             Me.UPanelTabReviznaSprava1.BXtraTabControl1.SelectedTabPageIndex = selectedTab
             richEdit.Dispose()
-            lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.UlozenaRve
+            lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uložená
             If jeHromadnaRS Then
-                lHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.UlozenaRve
+                lHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uložená
             End If
             RevSpravaCollection.Session.Save(RevSpravaCollection)
             RevSpravaCollection.Session.CommitChanges()
@@ -656,10 +656,10 @@ Public Class EditReviznaSprava
     Private Sub BarButtonItemDelete_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemDelete.ItemClick
         If MsgBox("Chcete vymazať obsah záložky 'Revízna správa' ? POZOR : Zmeny v záložke 'Výsledná revízna správa' sa stratia.", MsgBoxStyle.YesNo, "Vymazanie obsahu RS") = MsgBoxResult.Yes Then
             If Not RevSpravaCollection Is Nothing Then
-                lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Zrusena
+                lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Zmazaná
 
                 If jeHromadnaRS Then
-                    lHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Zrusena
+                    lHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Zmazaná
                 End If
                 CType(RevSpravaCollection.Session, UnitOfWorkSun).Delete(RevSpravaCollection)
                 CType(RevSpravaCollection.Session, UnitOfWorkSun).CommitChanges()
@@ -694,7 +694,7 @@ Public Class EditReviznaSprava
                 lRSKapitola.SetMemberValue("Rtf", richEdit.Document.GetRtfText(richEdit.Document.CreateRange(0, richEdit.Document.Range.End.ToInt)))
                 lRSKapitola.SetMemberValue("Text", richEdit.Document.GetText(richEdit.Document.CreateRange(0, richEdit.Document.Range.End.ToInt)))
                 For i As Integer = 0 To Me.UPanelTabReviznaSprava1.BXtraTabControl1.TabPages.Count - 2
-                    lTextInstance.Document.LoadDocument(Path.Combine(LayNew.Cesta, "0_" & VtzHelper.GetColumnNameOfRS(i) & "_RevSprava.rtf"), DocumentFormat.Rtf)
+                    lTextInstance.Document.LoadDocument(Path.Combine(LayNew.Cesta, "0_" & VtzHelper.GetColumnNameOfRS(i) & "_RevSprava.rtf"), DevExpress.XtraRichEdit.DocumentFormat.Rtf)
                     lRSKapitola.SetMemberValue(VtzHelper.GetColumnNameOfRS(i), lTextInstance.Document.GetRtfText(lTextInstance.Document.CreateRange(0, lTextInstance.Document.Range.End.ToInt)))
                 Next
                 richEdit.UpdateLinks()
@@ -732,9 +732,9 @@ Public Class EditReviznaSprava
                     lPriloha = New tPriloha(lAktualnaPrehliadka.Session)
                     lAktualnaPrehliadka.Zariadenie.Prilohy.Add(lPriloha)
 
-                    lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavreta
+                    lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá
                     If jeHromadnaRS Then
-                        lHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavreta
+                        lHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá
                     End If
 
                     Dim Cislo As String

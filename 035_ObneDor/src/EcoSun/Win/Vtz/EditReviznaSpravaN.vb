@@ -208,7 +208,7 @@ Public Class EditReviznaSpravaN
         ' This is True for Pripravena or Vytvorena, meaning the report was already saved. Each
         ' chapter's stored Rtf or Docx is then loaded instead of being rebuilt from the template
         ' column. Save sets Pripravena, so after the first save every reopen takes this path.
-        If lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Pripravena Or lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Vytvorena Then
+        If lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uložená Or lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
             lRSSchvalena = True
 
         End If
@@ -244,14 +244,14 @@ Public Class EditReviznaSpravaN
                 ' Chapter files live in LayNew.Cesta as "<c>_<n>_RevSprava.rtf", where the enum
                 ' concatenates as its numeric value. Any old file is deleted first, so a pass that
                 ' skips the save leaves no stale copy.
-                If File.Exists(System.IO.Path.Combine(LayNew.Cesta, c & "_" & EnumDruhTextu.RevSprava & "_RevSprava.rtf")) Then
-                    File.Delete(System.IO.Path.Combine(LayNew.Cesta, c & "_" & EnumDruhTextu.RevSprava & "_RevSprava.rtf"))
+                If File.Exists(System.IO.Path.Combine(LayNew.Cesta, c & "_" & EnumDruhTextu.Hlavicka_Uvod & "_RevSprava.rtf")) Then
+                    File.Delete(System.IO.Path.Combine(LayNew.Cesta, c & "_" & EnumDruhTextu.Hlavicka_Uvod & "_RevSprava.rtf"))
                 End If
                 ' Because lColumnName is the same for the whole loop, a column named "Uvod" means
                 ' only file 0 is written. Save, Lock and Refresh read file 0 back under a name
-                ' built from GetColumnNameOfRS(EnumDruhTextu.RevSprava), so both name forms must
+                ' built from GetColumnNameOfRS(EnumDruhTextu.Hlavicka_Uvod), so both name forms must
                 ' give the same file.
-                If c = 0 Or lColumnName <> "Uvod" Then lRSRichEditFinal.Document.SaveDocument(Path.Combine(LayNew.Cesta, c & "_" & EnumDruhTextu.RevSprava & "_RevSprava.rtf"), DocumentFormat.Rtf)
+                If c = 0 Or lColumnName <> "Uvod" Then lRSRichEditFinal.Document.SaveDocument(Path.Combine(LayNew.Cesta, c & "_" & EnumDruhTextu.Hlavicka_Uvod & "_RevSprava.rtf"), DevExpress.XtraRichEdit.DocumentFormat.Rtf)
             Next
 
 
@@ -465,7 +465,7 @@ Public Class EditReviznaSpravaN
         ' A device kind without a value runs no query and leaves collVzorText as it was.
         If Not (DataSpolFun.MaHodnotu(druhVtz)) Then Return
 
-        UrobKolekciuTextReviz(druhVtz, eTez, skupina, druhPrehliadky, sortProp, EnumDruhTextu.Text)
+        UrobKolekciuTextReviz(druhVtz, eTez, skupina, druhPrehliadky, sortProp, EnumDruhTextu.Hlavicka_Uvod)
 
         If collVzorText Is Nothing Then Return
     End Sub
@@ -587,7 +587,7 @@ Public Class EditReviznaSpravaN
             Dim lRSRichEditFinal = New bRichEditControl
             Dim lColumnName As String = String.Empty
 
-            lColumnName = VtzHelper.GetColumnNameOfRS(EnumDruhTextu.RevSprava)
+            lColumnName = VtzHelper.GetColumnNameOfRS(EnumDruhTextu.Hlavicka_Uvod)
 
             If File.Exists(System.IO.Path.Combine(LayNew.Cesta, "0" & "_" & lColumnName & "_RevSprava.rtf")) Then
                 lRSRichEditFinal.LoadDocument(System.IO.Path.Combine(LayNew.Cesta, "0" & "_" & lColumnName & "_RevSprava.rtf"))
@@ -677,16 +677,16 @@ Public Class EditReviznaSpravaN
             lRSKapitola.SetMemberValue("Rtf", lRSRichEdit.Document.GetRtfText(lRSRichEdit.Document.CreateRange(0, lRSRichEdit.Document.Range.End.ToInt)))
             lRSKapitola.SetMemberValue("Text", lRSRichEdit.Document.GetText(lRSRichEdit.Document.CreateRange(0, lRSRichEdit.Document.Range.End.ToInt)))
 
-            lRSUvod.Document.LoadDocument(Path.Combine(LayNew.Cesta, "0_" & VtzHelper.GetColumnNameOfRS(EnumDruhTextu.RevSprava) & "_RevSprava.rtf"), DocumentFormat.Rtf)
+            lRSUvod.Document.LoadDocument(Path.Combine(LayNew.Cesta, "0_" & VtzHelper.GetColumnNameOfRS(EnumDruhTextu.Hlavicka_Uvod) & "_RevSprava.rtf"), DevExpress.XtraRichEdit.DocumentFormat.Rtf)
             lRSKapitola.SetMemberValue(VtzHelper.GetColumnNameOfRS(0), lRSUvod.Document.GetRtfText(lRSUvod.Document.CreateRange(0, lRSUvod.Document.Range.End.ToInt)))
             lRSUvod.Dispose()
 
 
             ' Pripravena makes the next open load the stored Rtf or Docx instead of rebuilding
             ' from templates.
-            lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Pripravena
+            lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uložená
             If jeHromadnaRS Then
-                lHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Pripravena
+                lHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uložená
             End If
 
 
@@ -713,9 +713,9 @@ Public Class EditReviznaSpravaN
         If Not (RevSpravaCollection Is Nothing) Then
 
 
-            lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.CakaSaNaVytvorenieReviznejSpravy
+            lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Žiadna
             If jeHromadnaRS Then
-                lHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.CakaSaNaVytvorenieReviznejSpravy
+                lHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Žiadna
             End If
 
             CType(RevSpravaCollection.Session, UnitOfWorkSun).Delete(RevSpravaCollection)
@@ -764,7 +764,7 @@ Public Class EditReviznaSpravaN
         lRSKapitola.SetMemberValue("Rtf", lRSRichEdit.Document.GetRtfText(lRSRichEdit.Document.CreateRange(0, lRSRichEdit.Document.Range.End.ToInt)))
         lRSKapitola.SetMemberValue("Text", lRSRichEdit.Document.GetText(lRSRichEdit.Document.CreateRange(0, lRSRichEdit.Document.Range.End.ToInt)))
 
-        lRSUvod.Document.LoadDocument(Path.Combine(LayNew.Cesta, "0_" & VtzHelper.GetColumnNameOfRS(EnumDruhTextu.RevSprava) & "_RevSprava.rtf"), DocumentFormat.Rtf)
+        lRSUvod.Document.LoadDocument(Path.Combine(LayNew.Cesta, "0_" & VtzHelper.GetColumnNameOfRS(EnumDruhTextu.Hlavicka_Uvod) & "_RevSprava.rtf"), DevExpress.XtraRichEdit.DocumentFormat.Rtf)
         lRSKapitola.SetMemberValue(VtzHelper.GetColumnNameOfRS(0), lRSUvod.Document.GetRtfText(lRSUvod.Document.CreateRange(0, lRSUvod.Document.Range.End.ToInt)))
 
 
@@ -809,9 +809,9 @@ Public Class EditReviznaSpravaN
 
         Dim lPriloha As New tPriloha(CType(lAktualnaPrehliadka.Session, UnitOfWorkEcoSun))
         lAktualnaPrehliadka.Prilohy.Add(lPriloha)
-        lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Schvalena
+        lAktualnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá
         If jeHromadnaRS Then
-            lHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Schvalena
+            lHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá
         End If
 
         Dim CiselnaReviznaSpravaCislo As String = lAktualnaPrehliadka.CisloRevSpravy

@@ -47,7 +47,7 @@ Public Class EditSablonaReviznejSpravy
         BindXpoCheckEdit(BCheckEditGenerovatZPoloziek, NameOf(tSablonaReviznejSpravy.GenerovatZPoloziek))
 
         BImageComboBoxEditDruhVTZ.SetParams(Me, NameOf(tSablonaReviznejSpravy.DruhVtz), GetType(EnumDruhVTZ), False)
-        If EditObjectSablonaReviznejSpravy.DruhVtz = EnumDruhVTZ.None Then
+        If EditObjectSablonaReviznejSpravy.DruhVtz = EnumDruhVTZ.Undefined Then
             ' Existing bindings and columns are cleared before every BindXpoLookup call. Windows
             ' Forms rejects a second binding to the same property, and stale columns would
             ' otherwise remain.

@@ -231,7 +231,7 @@ Partial Class EditSkupinaVTZ
         Me.UPanelGridDefiniciaPrehliadok.filteringUIContext = Nothing
         Me.UPanelGridDefiniciaPrehliadok.FormatColumnsDict = Nothing
         Me.UPanelGridDefiniciaPrehliadok.GridID = Nothing
-        Me.UPanelGridDefiniciaPrehliadok.GridStatusBar = ObneDor.Fw.Win.StatusBarGrid.Nic
+        Me.UPanelGridDefiniciaPrehliadok.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Skryt
         Me.UPanelGridDefiniciaPrehliadok.IsLinqDatasource = False
         Me.UPanelGridDefiniciaPrehliadok.jePrezeraciMod = False
         Me.UPanelGridDefiniciaPrehliadok.KontrolovatChybneSumare = False

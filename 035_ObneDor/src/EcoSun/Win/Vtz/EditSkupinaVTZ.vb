@@ -89,7 +89,7 @@ Public Class EditSkupinaVTZ : Inherits _frmEditDetail
         Select Case CType(EditObject, tSkupinaVtz).DruhVtz
             Case 0
                 LayoutControlItem6.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-            Case EnumDruhVTZ.Osetrenie
+            Case EnumDruhVTZ.Elektrické
                 LayoutControlItem6.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             Case Else
                 BEnumGridLookUpEditTypElektrickehoZariadenia.Enabled = False

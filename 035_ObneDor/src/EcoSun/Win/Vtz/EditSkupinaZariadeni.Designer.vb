@@ -140,7 +140,7 @@ Partial Class EditSkupinaZariadeni
         Me.UPanelGridHromadnePrehliadky1.filteringUIContext = Nothing
         Me.UPanelGridHromadnePrehliadky1.FormatColumnsDict = Nothing
         Me.UPanelGridHromadnePrehliadky1.GridID = Nothing
-        Me.UPanelGridHromadnePrehliadky1.GridStatusBar = ObneDor.Fw.Win.GridStatusBar.Automaticky
+        Me.UPanelGridHromadnePrehliadky1.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Standard
         Me.UPanelGridHromadnePrehliadky1.IsLinqDatasource = False
         Me.UPanelGridHromadnePrehliadky1.jePrezeraciMod = False
         Me.UPanelGridHromadnePrehliadky1.LinqIFSource = Nothing
@@ -400,7 +400,7 @@ Partial Class EditSkupinaZariadeni
         Me.UPanelGridHromadneZariadenia1.filteringUIContext = Nothing
         Me.UPanelGridHromadneZariadenia1.FormatColumnsDict = Nothing
         Me.UPanelGridHromadneZariadenia1.GridID = Nothing
-        Me.UPanelGridHromadneZariadenia1.GridStatusBar = ObneDor.Fw.Win.GridStatusBar.Automaticky
+        Me.UPanelGridHromadneZariadenia1.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Standard
         Me.UPanelGridHromadneZariadenia1.IsLinqDatasource = False
         Me.UPanelGridHromadneZariadenia1.jePrezeraciMod = False
         Me.UPanelGridHromadneZariadenia1.LinqIFSource = Nothing

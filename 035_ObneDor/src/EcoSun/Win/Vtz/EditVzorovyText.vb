@@ -82,7 +82,7 @@ Public Class EditVzorovyText
                 Me.BLookUpEditXnoKategReviznejSpravy.DataBindings.Clear()
                 Me.BLookUpEditXnoKategReviznejSpravy.Properties.Columns.Clear()
                 Dim cxp As New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(tCisKategoriaReviznejSpravy),
-                                                       CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.ElektrickeRevizie, tez.ToString))
+                                                       CriteriaOperator.Parse("DruhVtz = ? AND TypZariadeniaElektricke = ?", EnumDruhVTZ.Elektrické, tez.ToString))
                 BindXpoLookup(BLookUpEditXnoKategReviznejSpravy, tCisKategoriaReviznejSpravy.Fields.Nazov.PropertyName, cxp, "KategReviznejSpravy!", tCisKategoriaReviznejSpravy.Fields.Nazov.PropertyName)
                 Dim tez_k As EnumTypCiselnika = CType(tez, EnumTypCiselnika)
                 ' For Kvalifikacia the category is fixed. The first matching row is preselected
@@ -112,7 +112,7 @@ Public Class EditVzorovyText
                 ' Only electrical revisions use the equipment type. For them the category is
                 ' filtered by kind and type in SetTEZ. For other kinds the type field is hidden
                 ' and the category is filtered by kind alone.
-                If druhvtz = EnumDruhVTZ.ElektrickeRevizie Then
+                If druhvtz = EnumDruhVTZ.Elektrické Then
                     Me.LayoutControlItem2.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                     SetTEZ()
                 Else
@@ -145,7 +145,7 @@ Public Class EditVzorovyText
         If DataSpolFun.MaHodnotu(Me.BEnumGridLookUpEditDruhVTZ.EditValue) Then
             Dim z1 As EnumDruhVTZ = CType(Me.BEnumGridLookUpEditDruhVTZ.EditValue, EnumDruhVTZ)
             If DataSpolFun.MaHodnotu(z1) Then
-                If z1 = EnumDruhVTZ.ElektrickeRevizie Then
+                If z1 = EnumDruhVTZ.Elektrické Then
                     SetTEZ()
                 End If
             End If

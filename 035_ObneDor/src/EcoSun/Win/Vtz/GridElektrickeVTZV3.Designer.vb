@@ -248,7 +248,7 @@ Partial Class GridElektrickeVTZV3
         Me.UPanelGridZariadenieElektricke.filteringUIContext = Nothing
         Me.UPanelGridZariadenieElektricke.FormatColumnsDict = CType(Nothing, System.Collections.Generic.Dictionary(Of String, String))
         Me.UPanelGridZariadenieElektricke.GridID = Nothing
-        Me.UPanelGridZariadenieElektricke.GridStatusBar = Global.DevExpress.XtraGrid.StatusBarMode.[Auto]
+        Me.UPanelGridZariadenieElektricke.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Standard
         Me.UPanelGridZariadenieElektricke.IsLinqDatasource = False
         Me.UPanelGridZariadenieElektricke.jePrezeraciMod = False
         Me.UPanelGridZariadenieElektricke.KontrolovatChybneSumare = False

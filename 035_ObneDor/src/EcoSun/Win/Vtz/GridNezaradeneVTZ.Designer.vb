@@ -196,7 +196,7 @@ Partial Class GridNezaradeneVTZ
         Me.UPanelGridZariadenieNezaradene.filteringUIContext = Nothing
         Me.UPanelGridZariadenieNezaradene.FormatColumnsDict = Nothing
         Me.UPanelGridZariadenieNezaradene.GridID = Nothing
-        Me.UPanelGridZariadenieNezaradene.GridStatusBar = Global.DevExpress.XtraEditors.StatusBarMode.Both
+        Me.UPanelGridZariadenieNezaradene.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Zobrazit
         Me.UPanelGridZariadenieNezaradene.IsLinqDatasource = False
         Me.UPanelGridZariadenieNezaradene.jePrezeraciMod = False
         Me.UPanelGridZariadenieNezaradene.LinqIFSource = Nothing

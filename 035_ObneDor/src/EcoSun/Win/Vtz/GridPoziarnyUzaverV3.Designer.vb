@@ -116,7 +116,7 @@ Partial Class GridPoziarnyUzaverV3
         Me.UPanelGridFilePrilohy.filteringUIContext = Nothing
         Me.UPanelGridFilePrilohy.FormatColumnsDict = Nothing
         Me.UPanelGridFilePrilohy.GridID = Nothing
-        Me.UPanelGridFilePrilohy.GridStatusBar = Fw.Win.GridStatusBarriadok.VyberDny
+        Me.UPanelGridFilePrilohy.GridStatusBar = Fw.Win.GridStatusBarItems.Standard
         Me.UPanelGridFilePrilohy.IsLinqDatasource = False
         Me.UPanelGridFilePrilohy.jePrezeraciMod = False
         Me.UPanelGridFilePrilohy.KontrolovatChybneSumare = False
@@ -301,7 +301,7 @@ Partial Class GridPoziarnyUzaverV3
         Me.UPanelGridPolozkyZariadenia.filteringUIContext = Nothing
         Me.UPanelGridPolozkyZariadenia.FormatColumnsDict = Nothing
         Me.UPanelGridPolozkyZariadenia.GridID = Nothing
-        Me.UPanelGridPolozkyZariadenia.GridStatusBar = Fw.Win.GridStatusBarriadok.VyberDny
+        Me.UPanelGridPolozkyZariadenia.GridStatusBar = Fw.Win.GridStatusBarItems.Standard
         Me.UPanelGridPolozkyZariadenia.IsLinqDatasource = False
         Me.UPanelGridPolozkyZariadenia.jePrezeraciMod = False
         Me.UPanelGridPolozkyZariadenia.KontrolovatChybneSumare = False
@@ -351,7 +351,7 @@ Partial Class GridPoziarnyUzaverV3
         Me.UPanelGridPorucha.filteringUIContext = Nothing
         Me.UPanelGridPorucha.FormatColumnsDict = Nothing
         Me.UPanelGridPorucha.GridID = Nothing
-        Me.UPanelGridPorucha.GridStatusBar = Fw.Win.GridStatusBarriadok.VyberDny
+        Me.UPanelGridPorucha.GridStatusBar = Fw.Win.GridStatusBarItems.Standard
         Me.UPanelGridPorucha.IsLinqDatasource = False
         Me.UPanelGridPorucha.jePrezeraciMod = False
         Me.UPanelGridPorucha.KontrolovatChybneSumare = False
@@ -401,7 +401,7 @@ Partial Class GridPoziarnyUzaverV3
         Me.UPanelGridDefiniciaPrehliadok.filteringUIContext = Nothing
         Me.UPanelGridDefiniciaPrehliadok.FormatColumnsDict = Nothing
         Me.UPanelGridDefiniciaPrehliadok.GridID = Nothing
-        Me.UPanelGridDefiniciaPrehliadok.GridStatusBar = Fw.Win.GridStatusBarriadok.VyberDny
+        Me.UPanelGridDefiniciaPrehliadok.GridStatusBar = Fw.Win.GridStatusBarItems.Standard
         Me.UPanelGridDefiniciaPrehliadok.IsLinqDatasource = False
         Me.UPanelGridDefiniciaPrehliadok.jePrezeraciMod = False
         Me.UPanelGridDefiniciaPrehliadok.KontrolovatChybneSumare = False
@@ -451,7 +451,7 @@ Partial Class GridPoziarnyUzaverV3
         Me.UPanelGridZoznamDokumetnacie1.filteringUIContext = Nothing
         Me.UPanelGridZoznamDokumetnacie1.FormatColumnsDict = Nothing
         Me.UPanelGridZoznamDokumetnacie1.GridID = Nothing
-        Me.UPanelGridZoznamDokumetnacie1.GridStatusBar = Fw.Win.GridStatusBarriadok.VyberDny
+        Me.UPanelGridZoznamDokumetnacie1.GridStatusBar = Fw.Win.GridStatusBarItems.Standard
         Me.UPanelGridZoznamDokumetnacie1.IsLinqDatasource = False
         Me.UPanelGridZoznamDokumetnacie1.jePrezeraciMod = False
         Me.UPanelGridZoznamDokumetnacie1.KontrolovatChybneSumare = False
@@ -501,7 +501,7 @@ Partial Class GridPoziarnyUzaverV3
         Me.UPanelGridPrehliadky1.filteringUIContext = Nothing
         Me.UPanelGridPrehliadky1.FormatColumnsDict = Nothing
         Me.UPanelGridPrehliadky1.GridID = Nothing
-        Me.UPanelGridPrehliadky1.GridStatusBar = Fw.Win.GridStatusBarriadok.VyberDny
+        Me.UPanelGridPrehliadky1.GridStatusBar = Fw.Win.GridStatusBarItems.Standard
         Me.UPanelGridPrehliadky1.IsLinqDatasource = False
         Me.UPanelGridPrehliadky1.jePrezeraciMod = False
         Me.UPanelGridPrehliadky1.KontrolovatChybneSumare = False
@@ -551,7 +551,7 @@ Partial Class GridPoziarnyUzaverV3
         Me.UPanelGridPoziarneUzavery1.filteringUIContext = Nothing
         Me.UPanelGridPoziarneUzavery1.FormatColumnsDict = Nothing
         Me.UPanelGridPoziarneUzavery1.GridID = Nothing
-        Me.UPanelGridPoziarneUzavery1.GridStatusBar = Fw.Win.GridStatusBarriadok.VyberDny
+        Me.UPanelGridPoziarneUzavery1.GridStatusBar = Fw.Win.GridStatusBarItems.Standard
         Me.UPanelGridPoziarneUzavery1.IsLinqDatasource = False
         Me.UPanelGridPoziarneUzavery1.jePrezeraciMod = False
         Me.UPanelGridPoziarneUzavery1.KontrolovatChybneSumare = False
@@ -601,7 +601,7 @@ Partial Class GridPoziarnyUzaverV3
         Me.UPanelGridNedostatky.filteringUIContext = Nothing
         Me.UPanelGridNedostatky.FormatColumnsDict = Nothing
         Me.UPanelGridNedostatky.GridID = Nothing
-        Me.UPanelGridNedostatky.GridStatusBar = Fw.Win.GridStatusBarriadok.VyberDny
+        Me.UPanelGridNedostatky.GridStatusBar = Fw.Win.GridStatusBarItems.Standard
         Me.UPanelGridNedostatky.IsLinqDatasource = False
         Me.UPanelGridNedostatky.jePrezeraciMod = False
         Me.UPanelGridNedostatky.KontrolovatChybneSumare = False

@@ -70,7 +70,7 @@ Namespace EcoSun.Win.Vtz
         ''' The main template is merged only when formatSablony is 1. For other values,
         ''' sourceDocument must already hold a document from an earlier call.
         ''' </summary>
-        Function GenerujMailMergeSablonu(targetDocument As API.Native.Document, mainDocument As API.Native.Document, formatSablony As Integer) As RichEditDocumentServer
+        Function GenerujMailMergeSablonu(targetDocument As DevExpress.XtraRichEdit.API.Native.Document, mainDocument As DevExpress.XtraRichEdit.API.Native.Document, formatSablony As Integer) As RichEditDocumentServer
 
             InicializujSablony()
 

@@ -306,11 +306,11 @@ Public Class OknoImportExportSafirs
                     ' Looks for this device's unfinished regular inspection of kind Revizie. Once
                     ' it is marked completed below, this lookup no longer finds it, so a second
                     ' import of the same line starts a new inspection.
-                    LvRevizia = Uow.FindObject(Of tPrehliadka)(CriteriaOperator.Parse("DruhVtz = ? And ZariadeniePHP = ? And DruhPrehliadky.Nazov = ? And Dokoncene = 0", EnumDruhVTZ.Revizie, lPHPZariadenie, "Pravidelná prehliadka"))
+                    LvRevizia = Uow.FindObject(Of tPrehliadka)(CriteriaOperator.Parse("DruhVtz = ? And ZariadeniePHP = ? And DruhPrehliadky.Nazov = ? And Dokoncene = 0", EnumDruhVTZ.PHP, lPHPZariadenie, "Pravidelná prehliadka"))
                     If LvRevizia Is Nothing Then
                         DatoveFunkcieVtz.PrehliadkaJedna(lPHPZariadenie, Nothing)
                         'Načítám za dňa Importu, spoločne za dátum revízie a dátum revízie.
-                        LvRevizia = Uow.FindObject(Of tPrehliadka)(CriteriaOperator.Parse("DruhVtz = ? And ZariadeniePHP = ? And DruhPrehliadky.Nazov = ? And Dokoncene = 0", EnumDruhVTZ.Revizie, lPHPZariadenie, "Pravidelná prehliadka"))
+                        LvRevizia = Uow.FindObject(Of tPrehliadka)(CriteriaOperator.Parse("DruhVtz = ? And ZariadeniePHP = ? And DruhPrehliadky.Nazov = ? And Dokoncene = 0", EnumDruhVTZ.PHP, lPHPZariadenie, "Pravidelná prehliadka"))
                         ' A new inspection takes both its date and its due date from field 7. The
                         ' cast parses the text with the current culture and throws if the text is
                         ' not a date.

@@ -46,7 +46,7 @@ Public Class PripravMasterDetailSablonu
     End Sub
 
     'pripravi šablonu pre dokument na všetky prehliadky
-    Public Function GenerujSablonuHlavickaPata(targetDocument As API.Native.Document, mainDocument As API.Native.Document, ByVal formatSablony As Integer) As RichEditDocumentServer
+    Public Function GenerujSablonuHlavickaPata(targetDocument As DevExpress.XtraRichEdit.API.Native.Document, mainDocument As DevExpress.XtraRichEdit.API.Native.Document, ByVal formatSablony As Integer) As RichEditDocumentServer
         ' 2 builds the bulk inspection body, and 3 and 4 the single inspection body. Any other
         ' value appends nothing and keeps sourceDocument as previously assigned.
         If formatSablony = 2 Then
@@ -92,7 +92,7 @@ Public Class PripravMasterDetailSablonu
         templatePathDetail = PripravSablonu.VratCestuSablony(lAplData, "MasterDetailMailMergeDetail.rtf", "MasterDetailMailMergeDetail.rtf", String.Empty)
         collDataDetail = lHromadnaPrehliadka.Prehliadky
         sourceDocument = New RichEditDocumentServer()
-        sourceDocument.LoadDocument(templatePath, DocumentFormat.Rtf)
+        sourceDocument.LoadDocument(templatePath, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
         Dim collDataSource As XPCollectionSun = Nothing
         ' Only the first inspection is the master data source, so master fields are filled once.
         ' The others are reached through collDataDetail.
@@ -121,7 +121,7 @@ Public Class PripravMasterDetailSablonu
 
         ' Assigned to the WithEvents field so its handler fills "TechnickeParametre".
         detailSourceDocument = New RichEditDocumentServer()
-        detailSourceDocument.LoadDocument(templatePathDetail, DocumentFormat.Rtf)
+        detailSourceDocument.LoadDocument(templatePathDetail, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
 
         Dim collDataSourceDetail As XPCollectionSun = Nothing
         collDataSourceDetail = New XPCollectionSun(lUow, GetType(tZariadenie), False)
@@ -149,7 +149,7 @@ Public Class PripravMasterDetailSablonu
         Next
 
         sourceDocument = New RichEditDocumentServer()
-        sourceDocument.LoadDocument(templatePath, DocumentFormat.Rtf)
+        sourceDocument.LoadDocument(templatePath, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
 
         Dim collDataSource As XPCollectionSun = Nothing
         collDataSource = New XPCollectionSun(lUow, GetType(tPrehliadka), False)
@@ -172,7 +172,7 @@ Public Class PripravMasterDetailSablonu
         Dim option1 As API.Native.MailMergeOptions
         If e.VariableName = "Prehliadky" Then
 
-            helperDocument.LoadDocument(templatePathDetail, DocumentFormat.Rtf)
+            helperDocument.LoadDocument(templatePathDetail, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
             option1 = helperDocument.Document.CreateMailMergeOptions()
             option1.DataSource = collDataDetail
             ' JoinTables merges all records of collDataDetail into one document.
@@ -181,7 +181,7 @@ Public Class PripravMasterDetailSablonu
             e.Value = targetDetailDocument.Document
             e.Handled = True
         ElseIf e.VariableName = "Polozky" Then
-            helperDocument.LoadDocument(templatePathDetail, DocumentFormat.Rtf)
+            helperDocument.LoadDocument(templatePathDetail, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
             ' The full merge runs only for the first "Polozky" field; later fields only add the
             ' next detail.
             If Me.poradoveCisloDetail = 0 Then
@@ -212,7 +212,7 @@ Public Class PripravMasterDetailSablonu
 
         If e.VariableName = "TechnickeParametre" Then
 
-            helperDocument.LoadDocument(templatePathDetailToDetail, DocumentFormat.Rtf)
+            helperDocument.LoadDocument(templatePathDetailToDetail, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
 
             option1 = helperDocument.Document.CreateMailMergeOptions()
             option1.DataSource = collDataTechParam

@@ -14,7 +14,7 @@ Namespace EcoSun.Win.Vtz
 Public Class PripravMeranieRozvadzac
 
     'vytvorenie zoznamu vsetkych meraní pre rozvádzači
-    Public Shared Function MeranieNaPolozkachRozvadzaca(ByVal lRichEditDocument As API.Native.Document, ByVal lAktualneZariadenie As tZariadenie, ByVal lAktualnaPrehliadka As tPrehliadka) As List(Of RichEditDocHelper.ListOfParagraphs)
+    Public Shared Function MeranieNaPolozkachRozvadzaca(ByVal lRichEditDocument As DevExpress.XtraRichEdit.API.Native.Document, ByVal lAktualneZariadenie As tZariadenie, ByVal lAktualnaPrehliadka As tPrehliadka) As List(Of RichEditDocHelper.ListOfParagraphs)
         Dim lCounter As Integer = 0
         Dim lVtzPolozkaRozvadzaca As tVtzPolozkaRozvadzaca
         Dim lTable As Table = Nothing

@@ -117,7 +117,7 @@ Namespace EcoSun.Win.Vtz
                                 holdNazovDruhZariadenia = lAktualnaPrehliadka.ZariadenieHydrant.DruhZariadeniaHydrant.Popis
                             End If
 
-                        Case EnumDruhVTZ.NeznamyTypVTZ
+                        Case EnumDruhVTZ.Nezaradené
                             If (lAktualnaPrehliadka.ZariadenieNezaradene.DruhZariadeniaNezaradene IsNot Nothing) Then
                                 holdNazovDruhZariadenia = lAktualnaPrehliadka.ZariadenieNezaradene.DruhZariadeniaNezaradene.Popis
                             End If
@@ -137,7 +137,7 @@ Namespace EcoSun.Win.Vtz
                                 holdNazovDruhZariadenia = lAktualnaPrehliadka.ZariadenieTlakove.DruhZariadeniaTlakove.Popis
                             End If
 
-                        Case EnumDruhVTZ.VPU
+                        Case EnumDruhVTZ.Uzavery
                             If lAktualnaPrehliadka.PoziarnyUzaver.DruhZariadeniaUzaver IsNot Nothing Then
                                 holdNazovDruhZariadenia = lAktualnaPrehliadka.PoziarnyUzaver.DruhZariadeniaUzaver.Popis
                             End If
@@ -268,7 +268,7 @@ Namespace EcoSun.Win.Vtz
                                         templatePath As String) As RichEditDocumentServer
 
             Dim sourceDocument As New RichEditDocumentServer()
-            sourceDocument.LoadDocument(templatePath, DocumentFormat.OpenXml)
+            sourceDocument.LoadDocument(templatePath, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
             sourceDocument.Options.Export.Html.EmbedImages = True
             sourceDocument.Options.MailMerge.DataSource = collData
             sourceDocument.Options.MailMerge.ViewMergedData = True
@@ -282,7 +282,7 @@ Namespace EcoSun.Win.Vtz
             Dim sourceDocument As RichEditDocumentServer = New RichEditDocumentServer()
             ' An empty path returns an empty server, and its RtfText is then an empty document.
             If Not String.IsNullOrEmpty(templatePath) Then
-                sourceDocument.LoadDocument(templatePath, DocumentFormat.Rtf)
+                sourceDocument.LoadDocument(templatePath, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
                 sourceDocument.Options.Export.Html.EmbedImages = True
                 sourceDocument.Options.MailMerge.DataSource = collData
                 sourceDocument.Options.MailMerge.ViewMergedData = True
@@ -311,7 +311,7 @@ Namespace EcoSun.Win.Vtz
             holdCollDataPrehliadky.Add(holdHromadnaPrehliadka.Prehliadky(0))
 
             If Not String.IsNullOrEmpty(templatePath) Then
-                sourceDocument.LoadDocument(templatePath, DocumentFormat.Rtf)
+                sourceDocument.LoadDocument(templatePath, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
                 sourceDocument.Options.Export.Html.EmbedImages = True
                 sourceDocument.Options.MailMerge.DataSource = holdCollDataPrehliadky
                 sourceDocument.Options.MailMerge.ViewMergedData = True
@@ -335,7 +335,7 @@ Namespace EcoSun.Win.Vtz
             If e.VariableName = "Prehliadky" Then
 
                 Dim templatePath As String = templatePathDetail
-                sourceDocument.LoadDocument(templatePath, DocumentFormat.Rtf)
+                sourceDocument.LoadDocument(templatePath, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
                 Dim options As MailMergeOptions = sourceDocument.Document.CreateMailMergeOptions()
                 options.DataSource = collDataPrehliadky
                 options.MergeMode = MergeMode.JoinTables
@@ -346,7 +346,7 @@ Namespace EcoSun.Win.Vtz
             ElseIf e.VariableName = "Polozky" Then
 
                 Dim templatePath As String = templatePathDetail
-                sourceDocument.LoadDocument(templatePath, DocumentFormat.Rtf)
+                sourceDocument.LoadDocument(templatePath, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
                 Dim options As MailMergeOptions = sourceDocument.Document.CreateMailMergeOptions()
                 options.DataSource = collDataPrehliadky
                 options.MergeMode = MergeMode.JoinTables

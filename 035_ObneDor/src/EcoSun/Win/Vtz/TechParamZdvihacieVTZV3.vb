@@ -49,10 +49,10 @@ Public Class TechParamZdvihacieVTZV3
         Dim uow = CType(lParentPanel.Uow, UnitOfWorkEcoSun)
         With SubFormPodrobnosti1
             SpolFun.BindXpoLookup(.BLookUpEditXnoDruhMerania,
-                              "Nazov", New XPCollectionSun(uow, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.ViazacieProstriedkyVTZType4)), "DruhMerania!", New String() {"Nazov"}, Nothing, 0)
+                              "Nazov", New XPCollectionSun(uow, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Zdvíhacie)), "DruhMerania!", New String() {"Nazov"}, Nothing, 0)
 
             SpolFun.BindXpoLookup(.BLookUpEditXnoTechnickeParametre,
-                          "Nazov", New XPCollectionSun(uow, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.ViazacieProstriedkyVTZType4)), "DruhTechnickehoParametra!", New String() {"Nazov"}, Nothing, 0)
+                          "Nazov", New XPCollectionSun(uow, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Zdvíhacie)), "DruhTechnickehoParametra!", New String() {"Nazov"}, Nothing, 0)
 
             SpolFun.BindXpoLookup(.BLookUpEditXnoDruhZariadenia, "Popis",
                                   New XPCollectionSun(uow, GetType(tDruhZariadeniaZdvihacie)), "DruhZariadeniaZdvihacie!", New String() {"Popis"}, Nothing, 0)

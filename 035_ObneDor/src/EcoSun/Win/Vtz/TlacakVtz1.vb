@@ -279,7 +279,7 @@ Public Class TlacakVtz1
                 ' spliced into the criteria text, and only the device and state go in as
                 ' parameters. Only finished inspections in state UzatvoreneVV match.
                 lOznacenePrehliadky = New XPCollectionSun(Of tPrehliadka)(Uow, _
-                                                            CriteriaOperator.Parse(String.Format("({0} = ? )", VtzHelper.GetColumnNameOfPrehliadka(lOznacenyObjekt.ClassInfo.Table.Name, "prehliadkacolumnname")) & " AND Dokoncene = True AND StavReviznejSpravy = ?", lOznacenyObjekt, EnumStavReviznejSpravy.UzatvoreneVV), lSortPrehliadka)
+                                                            CriteriaOperator.Parse(String.Format("({0} = ? )", VtzHelper.GetColumnNameOfPrehliadka(lOznacenyObjekt.ClassInfo.Table.Name, "prehliadkacolumnname")) & " AND Dokoncene = True AND StavReviznejSpravy = ?", lOznacenyObjekt, EnumStavReviznejSpravy.Uzavretá), lSortPrehliadka)
                 If lOznacenePrehliadky.Count > 0 Then
                     ' Sorting by Datum descending puts the newest closed inspection at index 0, so
                     ' older closed reports of the same device are never shown.

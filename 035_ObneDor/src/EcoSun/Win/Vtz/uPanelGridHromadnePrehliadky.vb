@@ -117,12 +117,12 @@ Public Class uPanelGridHromadnePrehliadky
             Dim oHromadnaPrehliadka As tHromadnaPrehliadka = lViewGetRow
             For Each oPrehliadka As tPrehliadka In oHromadnaPrehliadka.Prehliadky
                 If oPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
-                    oPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Odomknuta
+                    oPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Otvorená
                     oPrehliadka.SaveAndCommit()
                 End If
             Next
             If oHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
-                oHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Odomknuta
+                oHromadnaPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Otvorená
                 oHromadnaPrehliadka.SaveAndCommit()
                 Call Fw.Win.Info.Vystraha("Revízna správa je sprístupnená pre editáciu !")
             End If
@@ -370,7 +370,7 @@ Public Class uPanelGridHromadnePrehliadky
         ' not opened.
         Dim path As String = oAplikaciaData.Cesty.TempNewGuid
         Dim filename As String = System.IO.Path.Combine(path, "Revízna správa_" & oPrehliadky.SkupinaZariadeni.Nazov & ".xlsx")
-        workbook.SaveDocument(filename, DocumentFormat.OpenXml)
+        workbook.SaveDocument(filename, DevExpress.Spreadsheet.DocumentFormat.OpenXml)
         ' The dialog opens on the saved file. On OK the chosen file is opened by its associated
         ' application through the shell.
         Dim fd As New OpenFileDialog
@@ -511,7 +511,7 @@ Public Class uPanelGridHromadnePrehliadky
                 Navratovka = "ELEKTRICKÉ ZARIADENIA"
             Case EnumDruhVTZ.Hydrant
                 Navratovka = "HYDRANTY"
-            Case EnumDruhVTZ.MerneNeodstranitFin
+            Case EnumDruhVTZ.Nezaradené
                 Navratovka = "NEZARADENÉ ZARIADENIA"
             Case EnumDruhVTZ.PHP
                 Navratovka = "PHP ZARIADENIA"
@@ -519,7 +519,7 @@ Public Class uPanelGridHromadnePrehliadky
                 Navratovka = "PLYNOVÉ ZARIADENIA"
             Case EnumDruhVTZ.Tlakové
                 Navratovka = "TLAKOVÉ ZARIADENIA"
-            Case EnumDruhVTZ.ProtipozarnePrvky
+            Case EnumDruhVTZ.Uzavery
                 Navratovka = "POŽIARNE UZÁVERY"
             Case EnumDruhVTZ.Zdvíhacie
                 Navratovka = "ZDVÍHACIE ZARIADENIA"

@@ -27,7 +27,7 @@ Public Class uPanelGridVzorovyText
             ' unless it is Ine, which falls back to the raw group value.
             If vInfo.GroupValueText = "0" Then
                 vInfo.GroupText = "<color=LightGreen>" & "nezaradené" & "</color> "
-            ElseIf CType(GridView.GetRow(e.RowHandle), tTextReviznejSpravy).DruhVtz <> EnumDruhVTZ.Ine Then
+            ElseIf CType(GridView.GetRow(e.RowHandle), tTextReviznejSpravy).DruhVtz <> EnumDruhVTZ.A_OSTATNE Then
                 vInfo.GroupText = "<color=LightGreen>" & CType(GridView.GetRow(e.RowHandle), tTextReviznejSpravy).DruhVtz.ToString & "</color> "
             Else
                 vInfo.GroupText = "<color=LightGreen>" & vInfo.GroupValueText & "</color> "

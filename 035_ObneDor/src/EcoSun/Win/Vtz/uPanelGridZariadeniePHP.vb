@@ -99,7 +99,7 @@ Public Class uPanelGridZariadeniePHP
         If umiestnenieObjektu Is Nothing Then
             umiestnenieObjektu = New tUmiestnenie(uowUmiest)
             umiestnenieObjektu.Popis = umiestnenie
-            umiestnenieObjektu.DruhVtz = EnumDruhVTZ.tObjekt
+            umiestnenieObjektu.DruhVtz = EnumDruhVTZ.PHP
             umiestnenieObjektu.Organizacia = org
 
             ' The address is copied only when the organization has a postal address.

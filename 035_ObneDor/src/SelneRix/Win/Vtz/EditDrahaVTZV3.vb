@@ -228,7 +228,7 @@ Public Class EditDrahaVTZV3
             Call SkryLayoutItem(SubFormZariadenieVTZ1.BGridLookUpEditXnoPrevadzka, SubFormZariadenieVTZ1.LayoutControlItemPrevadzka)
             SkryLayoutItemForButton(SubFormZariadenieVTZ1.BSimpleButtonHarmonogramPrehliadok, SubFormZariadenieVTZ1.LayoutControlItemTlacidloHarmonogram,
                                     "VtzModulyPrehliadky")
-            If EditObjectZariadenie.DruhVtz = dataSelneRix.EnumDruhVTZ.rol_SU_ElektrickeVTZ Then
+            If EditObjectZariadenie.DruhVtz = dataSelneRix.EnumDruhVTZ.Elektrické Then
                 SubFormZariadenieVTZ1.LayoutControlItemDruhElektrickehoZariadenia.Visibility = LayoutVisibility.Always
             Else
                 SubFormZariadenieVTZ1.LayoutControlItemDruhElektrickehoZariadenia.Visibility = LayoutVisibility.Never

@@ -1085,8 +1085,8 @@ Partial Public Class EditPrehliadkaVTZ
     Private Sub BSimpleButtonUnlock_Click(sender As Object, e As EventArgs) Handles panelReviznaSprava.TlacidloUnlock
         ' Only a locked report is unlocked. The new state is stored with the record on the next
         ' save.
-        If Me.EditObjectPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Zamknuta_pre_editaciu Then
-            Me.EditObjectPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Sprístupnená_pre_editaciu
+        If Me.EditObjectPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Uzavretá Then
+            Me.EditObjectPrehliadka.StavReviznejSpravy = EnumStavReviznejSpravy.Otvorená
 
             ObneDor.Fw.Win.Info.Vystraha("Revízna správa je sprístupnená pre editáciu !")
         End If

@@ -339,7 +339,7 @@ Public Class EditVyberHarmonogramRevizii
                 Case EnumDruhVTZ.Uzavery
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzPoziarnyUzaver).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieZdvihacie
+                Case EnumDruhVTZ.Zdvíhacie
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieZdvihacie).DefiniciePrehliadok)
 
                 Case EnumDruhVTZ.Kalibrácia
@@ -595,7 +595,7 @@ Public Class EditVyberHarmonogramRevizii
 
         ' The file is saved before the dialog is shown, so it remains on disk even when the user
         ' cancels.
-        wbk.SaveDocument(lAdresarCYREZA, DocumentFormat.OpenXml)
+        wbk.SaveDocument(lAdresarCYREZA, DevExpress.Spreadsheet.DocumentFormat.OpenXml)
 
         ' The dialog opens in that folder with the new file preselected. The chosen file is opened
         ' through the shell with the application registered for it.
@@ -910,7 +910,7 @@ Public Class EditVyberHarmonogramRevizii
                 Case EnumDruhVTZ.Uzavery
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzPoziarnyUzaver).DefiniciePrehliadok)
 
-                Case EnumDruhVTZ.tVtzZariadenieZdvihacie
+                Case EnumDruhVTZ.Zdvíhacie
                     lDefiniciePrehliadok = (CType(lZariadeni, tVtzZariadenieZdvihacie).DefiniciePrehliadok)
 
                 Case EnumDruhVTZ.Kalibrácia
@@ -1193,7 +1193,7 @@ Public Class EditVyberHarmonogramRevizii
         lNazovSuboru += ".xlsx"
         Dim lAdresarCYREZA As String = IO.Path.Combine(lAdresar, lNazovSuboru)
 
-        wbk.SaveDocument(lAdresarCYREZA, DocumentFormat.OpenXml)
+        wbk.SaveDocument(lAdresarCYREZA, DevExpress.Spreadsheet.DocumentFormat.OpenXml)
 
         Dim dlg = New OpenFileDialog
         dlg.InitialDirectory = lAdresar

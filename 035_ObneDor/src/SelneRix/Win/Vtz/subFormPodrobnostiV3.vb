@@ -13,9 +13,9 @@ Public Class subFormPodrobnostiV3
         ' Measurement kinds and technical parameters are limited to the Privod category, while
         ' device kinds are not filtered.
         SpolFun.BindXpoLookup(BLookUpEditXnoDruhMerania, "Nazov",
-                              New XPCollectionSun(uow, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Privod)), "DruhMerania!", New String() {"Nazov"}, Nothing, 0)
+                              New XPCollectionSun(uow, GetType(tDruhMerania), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Dráha)), "DruhMerania!", New String() {"Nazov"}, Nothing, 0)
         SpolFun.BindXpoLookup(BLookUpEditXnoTechnickeParametre, "Nazov",
-                              New XPCollectionSun(uow, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Privod)), "DruhTechnickehoParametra!", New String() {"Nazov"}, Nothing, 0)
+                              New XPCollectionSun(uow, GetType(tDruhTechnickehoParametra), CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.Dráha)), "DruhTechnickehoParametra!", New String() {"Nazov"}, Nothing, 0)
         SpolFun.BindXpoLookup(BLookUpEditXnoDruhZariadenia, "Popis", New XPCollectionSun(uow, GetType(tDruhZariadeniaDraha)), "DruhZariadeniaDraha!", New String() {"Popis"}, Nothing, 0)
 
 
