@@ -92,7 +92,7 @@ Public Class EditDruhTechnickehoParametra
         Me.BImageComboBoxEditDruhZariadenia.SetParams(Me, NameOf(Data.tCisTechnickyParameter.DruhVtz), GetType(Data.EnumDruhVTZ))
         Me.BImageComboBoxEditTypElektrickehoZariadenia.SetParams(Me, NameOf(Data.tCisTechnickyParameter.TypZariadeniaElektricke), GetType(Data.EnumTypCiselnika))
         Me.BindXpoTextEdit(Me.BTextEditNazov, NameOf(Data.tCisTechnickyParameter.Nazov))
-        Me.BindXpoTextEdit(Me.BTextEditPopis, NameOf(Data.tCisTechnickyParameter.Popis))
+        Me.BindXpoTextEdit(Me.BTextEditPopis, NameOf(Data.tDruhTechnickehoParametra.Popis))
     End Sub
 
     Private Sub BImageComboBoxEditDruhZariadenia_EditValueChanged(sender As Object, e As System.EventArgs) Handles BImageComboBoxEditDruhZariadenia.EditValueChanged

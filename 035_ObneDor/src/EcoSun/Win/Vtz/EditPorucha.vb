@@ -149,10 +149,10 @@ Partial Public Class EditPorucha
 			CreateLayoutItemPrepojenieCRM("panelPrepojenieCRM", panelPrepojenieCRM)
 			' All four lookups use the same tPripad query, narrowed by Typ, and each writes to its
 			' own reference property.
-			Me.BindSearchLookUpEditLinq(panelPrepojenieCRM.BSearchLookUpEditLinqPripadObchod, SpolFunES.GetDisplayMemberPripad(AplikaciaData), GetQuery(Of tPripad).Where(Function(prip) prip.Typ = tPripad.eTyp.ObchodnyPripad), "ObchodnyPripad!", SpolFunES.GetStlpcePripad(AplikaciaData), 750, 0)
-			Me.BindSearchLookUpEditLinq(panelPrepojenieCRM.BSearchLookUpEditLinqPripadProjekt, SpolFunES.GetDisplayMemberPripad(AplikaciaData), GetQuery(Of tPripad).Where(Function(prip) prip.Typ = tPripad.eTyp.Projekt), "Projekt!", SpolFunES.GetStlpcePripad(AplikaciaData), 750, 0)
-			Me.BindSearchLookUpEditLinq(panelPrepojenieCRM.BSearchLookUpEditLinqPripadServis, SpolFunES.GetDisplayMemberPripad(AplikaciaData), GetQuery(Of tPripad).Where(Function(prip) prip.Typ = tPripad.eTyp.ServisnyPripad), "ServisnyPripad!", SpolFunES.GetStlpcePripad(AplikaciaData), 750, 0)
-			Me.BindSearchLookUpEditLinq(panelPrepojenieCRM.BSearchLookUpEditLinqPripadReklamacia, SpolFunES.GetDisplayMemberPripad(AplikaciaData), GetQuery(Of tPripad).Where(Function(prip) prip.Typ = tPripad.eTyp.Reklamacia), "Reklamacia!", SpolFunES.GetStlpcePripad(AplikaciaData), 750, 0)
+			Me.BindSearchLookUpEditLinq(panelPrepojenieCRM.BSearchLookUpEditLinqPripadObchod, SpolFunES.GetDisplayMemberPripad(AplikaciaData), GetQuery(Of tPripad).Where(Function(prip) prip.Typ = eTypPripadu.Obchod), "ObchodnyPripad!", SpolFunES.GetStlpcePripad(AplikaciaData), 750, 0)
+			Me.BindSearchLookUpEditLinq(panelPrepojenieCRM.BSearchLookUpEditLinqPripadProjekt, SpolFunES.GetDisplayMemberPripad(AplikaciaData), GetQuery(Of tPripad).Where(Function(prip) prip.Typ = eTypPripadu.Projekt), "Projekt!", SpolFunES.GetStlpcePripad(AplikaciaData), 750, 0)
+			Me.BindSearchLookUpEditLinq(panelPrepojenieCRM.BSearchLookUpEditLinqPripadServis, SpolFunES.GetDisplayMemberPripad(AplikaciaData), GetQuery(Of tPripad).Where(Function(prip) prip.Typ = eTypPripadu.Servis), "ServisnyPripad!", SpolFunES.GetStlpcePripad(AplikaciaData), 750, 0)
+			Me.BindSearchLookUpEditLinq(panelPrepojenieCRM.BSearchLookUpEditLinqPripadReklamacia, SpolFunES.GetDisplayMemberPripad(AplikaciaData), GetQuery(Of tPripad).Where(Function(prip) prip.Typ = eTypPripadu.Reklamácia), "Reklamacia!", SpolFunES.GetStlpcePripad(AplikaciaData), 750, 0)
 		Else
 			LayoutControlGroupPrepojenieCRM.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 		End If

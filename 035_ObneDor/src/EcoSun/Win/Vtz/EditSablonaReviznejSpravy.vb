@@ -236,7 +236,7 @@ Public Class EditSablonaReviznejSpravy
         ' Generating from an inspection always uses tPrehliadka as the entity and shows the
         ' inspection kind row. Otherwise the row is hidden and the entity is the equipment class
         ' of the chosen kind.
-        If PomGenerovanie = EnumGenerovanieSablony.ZPrehliadky Then
+        If PomGenerovanie = EnumGenerovanieSablony.z_prehliadky Then
             BLayoutControlItemDruhPrehliadky.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             Entita = GetType(tPrehliadka)
             Select Case PomDruhVTZ
@@ -338,7 +338,7 @@ Public Class EditSablonaReviznejSpravy
             End Select
         End If
 
-        BLookUpEditSablonaCestaNazovSuboru.SetParams(MergeFields, "Revízne správy", False, Entita, Nothing, NameOf(tSablonaReviznejSpravy.Sablona))
+        BLookUpEditSablonaCestaNazovSuboru.SetParams(MergeFields, "Revízne správy", False, Entita, Nothing, NameOf(tSablonaReviznejSpravy.CestaNazovSuboru))
 
     End Sub
 

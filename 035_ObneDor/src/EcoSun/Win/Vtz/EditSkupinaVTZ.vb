@@ -55,7 +55,7 @@ Public Class EditSkupinaVTZ : Inherits _frmEditDetail
     End Property
 
     Private Sub InitProperties()
-        BCheckedComboBoxEditSuborySablony.Adresar = AplikaciaData.Cesty.UsersDir("Protokoly")
+        BCheckedComboBoxEditSuborySablony.Adresar = AplikaciaData.Cesty.UsersDir("Protokoly", True)
         BEnumGridLookUpEditDruhVTZ.SetParams(Me, "DruhVtz", GetType(EnumDruhVTZ))
         BEnumGridLookUpEditTypElektrickehoZariadenia.SetParams(me, "TypZariadeniaElektricke", GetType(EnumTypCiselnika))
         BindXpoTextEdit(BTextEditSkupinaKod, tSkupinaVtz.Fields.SkupinaKod.PropertyName)

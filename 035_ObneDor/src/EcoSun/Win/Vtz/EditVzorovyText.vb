@@ -62,7 +62,7 @@ Public Class EditVzorovyText
 
         Me.BEnumGridLookUpEditTypElektrickehoZariadenia.SetParams(Me, tTextReviznejSpravy.Fields.TypZariadeniaElektricke.PropertyName, GetType(EnumTypCiselnika), False)
         Me.BEnumGridLookUpEditDruhTextu.SetParams(Me, tTextReviznejSpravy.Fields.DruhTextu.PropertyName, GetType(EnumDruhTextu), False)
-        BindXpoTextEdit(BTextEditKlucoveSlovo, tTextReviznejSpravy.Fields.KlucoveSlovo.PropertyName)
+        BindXpoTextEdit(BTextEditKlucoveSlovo, NameOf(tTextReviznejSpravy.KlucoveSlovo))
         ' Tato cast nastavuje or. text
         Me.UPanelRichEdit1.RichEditControl.DataBindings.Add(New System.Windows.Forms.Binding("Text", EditCollection, tTextReviznejSpravy.Fields.Text.PropertyName, True))
         ' The record stores both plain text and RTF. The RTF carries the styles and numbering.

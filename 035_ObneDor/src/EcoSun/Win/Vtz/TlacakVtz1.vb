@@ -39,7 +39,7 @@ Public Class TlacakVtz1
 
         Me.InitializeComponent()
 
-        TypTlacenia = eTypTlaceniaTlacak.Alfabeticky
+        TypTlacenia = eTypTlaceniaTlacak.Report
         ' Gives the panel its own unit of work. Every query and collection built in this class
         ' goes through Uow.
         Me.Uow = New UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
@@ -51,7 +51,7 @@ Public Class TlacakVtz1
     ''' so callers cannot tell from the result whether a report was produced.
     ''' </summary>
     Public Overloads Overrides Function Tlac(ByVal odkial As eGroupNastavenieTlace, ByVal cotlacim As eTypTlace) As Boolean
-        Dim RepHelper As New ReportHelperEcoSun(Me, eIDTlacitka.TlacitkoTlacitZostavy)
+        Dim RepHelper As New ReportHelperEcoSun(Me, {eIDTlacitka.TlacitkoTlacitZostavy})
 
         tempDirectory = oAplikaciaWin.AplikaciaData.Cesty.DefaultDir(Fw.Base.Cesty.eTypDefault.DefaultTmp, EnumDefDir.Lokalny)
         Dim rpar As New ReportParObjEcoSun
@@ -180,7 +180,7 @@ Public Class TlacakVtz1
     End Function
 
     Public Overloads Overrides Sub ChcemPridatVlastne()
-        If oTlacakTree.TypStav = eTypStav.Vlastne Then
+        If oTlacakTree.TypStav = eTypStav.MaVlastne Then
         End If
 
     End Sub
