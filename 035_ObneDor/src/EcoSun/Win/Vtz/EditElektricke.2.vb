@@ -280,7 +280,7 @@ Partial Class EditElektricke
             If DataSpolFun.MaHodnotu(itemCisDefiniciaPrehliadky.Mierka) Then
                 itemDefinicia.Mierka = itemCisDefiniciaPrehliadky.Mierka
             Else
-                itemDefinicia.Mierka = eMierka.Sekund
+                itemDefinicia.Mierka = eMierka.Mesiace
             End If
             itemDefinicia.ZariadenieElektricke = EditObject
             CType(EditObject, tVtzZariadenieElektricke).DefiniciePrehliadok.Add(itemDefinicia)
@@ -330,7 +330,7 @@ Partial Class EditElektricke
                 definicia.Interval = vplyvProstrediaInterval
             End If
 
-            definicia.Mierka = eMierka.Sekund
+            definicia.Mierka = eMierka.Mesiace
             ' The space and environment influence are copied only when the location editor has a
             ' value.
             If BLookUpEditXnoUmiestnenie.EditValue IsNot Nothing Then

@@ -211,7 +211,7 @@ Partial Class GridDrahaVTZV3
         Me.UPanelGridZariadenieDraha.filteringUIContext = Nothing
         Me.UPanelGridZariadenieDraha.FormatColumnsDict = Nothing
         Me.UPanelGridZariadenieDraha.GridID = Nothing
-        Me.UPanelGridZariadenieDraha.GridStatusBar = ObneDor.Fw.Base.StavPanelu.Reload
+        Me.UPanelGridZariadenieDraha.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Standard
         Me.UPanelGridZariadenieDraha.IsLinqDatasource = False
         Me.UPanelGridZariadenieDraha.jePrezeraciMod = False
         Me.UPanelGridZariadenieDraha.KontrolovatChybneSumare = False

@@ -16,4 +16,29 @@ Namespace EcoSun.Win.Vtz
     Public Enum SposobEvidencieEcosun
         PodlaPrevadzky = 1
     End Enum
+    ' s11 g035: the same codes under the names GridZariadenieElektricke, GridZariadeniePHPV3 and GridElektrickeVTZV3 give them
+    Public Enum enumSposobEvidencie
+        PodlaPrevadzky = 1
+        Zakladne = 3
+    End Enum
+
+    Public Enum TypEvidencieVTZ
+        PodlaPrevadzkyVelkychCelkov = 1
+        Zakladne = 3
+    End Enum
+
+    Public NotInheritable Class bEnums
+        Public Enum RozdelenieEvidencieEnum
+            PodlaPrevadzky = 1
+            Zakladne = 3
+        End Enum
+    End Class
+
+    ' s11 g035: tNastaveniaEcoSunGlobal.TypVzhladuVTZ (041 enumTypVzhladuVTZ: 0 version 3, 1 version 2, 2 version 1) under
+    ' the names GridZariadenieElektricke gives it: the V3 set, the VTZ set and the plain set of screens
+    Public Enum enumVzhliadEditVTZ
+        DrareLia = 0
+        FenveTec = 1
+        ZalveZo = 2
+    End Enum
 End Namespace

@@ -444,7 +444,7 @@ Public Class EditElektrickeVTZ
             objDP.Definicia = itemDefinicia
             objDP.Interval = itemDefinicia.Interval
             ' A catalogue row without a scale falls back to eMierka.IntervalVseobecne.
-            If MaHodnotu(itemDefinicia.Mierka) Then objDP.Mierka = itemDefinicia.Mierka Else objDP.Mierka = eMierka.IntervalVseobecne
+            If MaHodnotu(itemDefinicia.Mierka) Then objDP.Mierka = itemDefinicia.Mierka Else objDP.Mierka = eMierka.Mesiace
             objDP.ZariadenieElektricke = EditObject
             EditObjectZariadenie.DefiniciePrehliadok.Add(objDP)
         Next
@@ -493,7 +493,7 @@ Public Class EditElektrickeVTZ
             Else
                 objDP.Interval = dobaVP
             End If
-            objDP.Mierka = eMierka.IntervalVseobecne
+            objDP.Mierka = eMierka.Mesiace
             ' Space and influence are copied only while the location lookup holds a value.
             If SubFormZariadenieVTZ1.BLookUpEditXnoUmiestnenie.EditValue IsNot Nothing Then
                 objDP.Priestor = priestor
