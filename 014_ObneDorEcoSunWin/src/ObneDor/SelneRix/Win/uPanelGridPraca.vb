@@ -5,7 +5,7 @@ Namespace Global.ObneDor.SelneRix.Win
     ''' (InitAsChildEdit/InitAsChildPanel over their Prace), the panel GridPraca shows, and the panel the
     ''' technician's performance report (EditVykonTechnika) is opened from. Everything it does is the grid panel's.
     ''' </summary>
-    Public Class uPanelGridPraca
+    Partial Public Class uPanelGridPraca
         Inherits ObneDor.Fw.Win.uPanelGrid
 
         ' r7d: the members GridPraca (ObneDor/SelneRix/Win/GridPraca.vb) sets and reads.
