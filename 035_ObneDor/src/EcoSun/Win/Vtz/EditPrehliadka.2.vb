@@ -183,29 +183,29 @@ Partial Public Class EditPrehliadka
                 Dim idUdaj As enumUdajePrehliadky = CType(tmpidUdaj, enumUdajePrehliadky)
                 Select Case idUdaj
                     Case enumUdajePrehliadky.Prehliadka : S += "Prehliadka"
-                    Case enumUdajePrehliadky.DruhVtz : If Zar IsNot Nothing Then S += Zar.DruhVtz.ToString
-                    Case enumUdajePrehliadky.DruhPrehliadky
+                    Case enumUdajePrehliadky.Druh_VTZ : If Zar IsNot Nothing Then S += Zar.DruhVtz.ToString
+                    Case enumUdajePrehliadky.Druh_prehliadky
                         If EditObjectPrehliadka.DefiniciaPrehliadky IsNot Nothing Then
                             If EditObjectPrehliadka.DefiniciaPrehliadky.Definicia.DruhPrehliadky IsNot Nothing Then S += EditObjectPrehliadka.DefiniciaPrehliadky.Definicia.DruhPrehliadky.Nazov
                         Else
                             If EditObjectPrehliadka.DruhPrehliadky IsNot Nothing Then S += EditObjectPrehliadka.DruhPrehliadky.Nazov
                         End If
-                    Case enumUdajePrehliadky.Vykonavatel :
+                    Case enumUdajePrehliadky.Vykonávateľ_prehliadky :
                         If EditObjectPrehliadka.DefiniciaPrehliadky IsNot Nothing Then
                             If EditObjectPrehliadka.DefiniciaPrehliadky.Definicia.VykonavatelPrehliadky IsNot Nothing Then S += EditObjectPrehliadka.DefiniciaPrehliadky.Definicia.VykonavatelPrehliadky.Vykonavatel
                         Else
                             If EditObjectPrehliadka.VykonavatelPrehliadky IsNot Nothing Then S += EditObjectPrehliadka.VykonavatelPrehliadky.Vykonavatel
                         End If
-                    Case enumUdajePrehliadky.EvidencneCislo : If Zar IsNot Nothing Then S += Zar.EvidencneCislo
-                    Case enumUdajePrehliadky.NazovZariadenia : If Zar IsNot Nothing Then S += Zar.Nazov
-                    Case enumUdajePrehliadky.Organizacia : If Zar IsNot Nothing AndAlso Zar.Organizacia IsNot Nothing Then S += Zar.Organizacia.Nazov
+                    Case enumUdajePrehliadky.Evidenčné_číslo_zariadenia : If Zar IsNot Nothing Then S += Zar.EvidencneCislo
+                    Case enumUdajePrehliadky.Názov_zariadenia : If Zar IsNot Nothing Then S += Zar.Nazov
+                    Case enumUdajePrehliadky.Organizácia : If Zar IsNot Nothing AndAlso Zar.Organizacia IsNot Nothing Then S += Zar.Organizacia.Nazov
                 End Select
 
                 ' The separator follows every used part except slot 6 and NepouzitySetkyUdaj, even
                 ' when the part added no text. Slots 1=Prehliadka, 2=DruhVtz and 3=EvidencneCislo
                 ' with separator " - " give "Prehliadka - <kind> - <number> - ", with a trailing
                 ' separator.
-                If idUdaj <> enumUdajePrehliadky.NepouzitySetkyUdaj AndAlso i <> 6 Then S += AplikaciaData.Nastavenia.Global.VtzOddelovacUdajov
+                If idUdaj <> enumUdajePrehliadky.Nič AndAlso i <> 6 Then S += AplikaciaData.Nastavenia.Global.VtzOddelovacUdajov
 
             End If
         Next

@@ -273,10 +273,10 @@ Public Class EditPrehliadkaVTZV3
             panelPrace.InitAsChildEdit(EditObject, NameOf(tUloha.Prace), Nothing, Me.AplikaciaWin, True, Nothing, True)
 
         ElseIf nazovStranky = Me.BXtraTabPageNedostatky.Name Then
-            panelNedostatky.Name = "uPanelGridNedostatok_" + NameOf(tUloha.Polozky)
-            panelNedostatky.DC_Postfix = NameOf(tUloha.Polozky)
+            panelNedostatky.Name = "uPanelGridNedostatok_" + "Polozky"
+            panelNedostatky.DC_Postfix = "Polozky"
             page.AddPanel(panelNedostatky, LayNew)
-            panelNedostatky.InitAsChildEdit(EditObject, NameOf(tUloha.Nedostatky), Nothing, Me.AplikaciaWin, True, Nothing, True)
+            panelNedostatky.InitAsChildEdit(EditObject, NameOf(tPrehliadka.Nedostatky), Nothing, Me.AplikaciaWin, True, Nothing, True)
 
         ElseIf nazovStranky = Me.BXtraTabPageMerania.Name Then
             Dim panel As New uPanelGridMeranie
@@ -291,7 +291,7 @@ Public Class EditPrehliadkaVTZV3
         ElseIf nazovStranky = Me.BXtraTabPageKontroly.Name Then
             Dim panel As New uPanelGridKontrola
             page.AddPanel(panel, LayNew)
-            panel.InitAsChildEdit(EditObject, NameOf(tUloha.Kontroly), Nothing, Me.AplikaciaWin, True, Nothing, True)
+            panel.InitAsChildEdit(EditObject, NameOf(tPrehliadka.Kontroly), Nothing, Me.AplikaciaWin, True, Nothing, True)
 
         ElseIf nazovStranky = Me.BXtraTabPagePrilohy.Name Then
             Dim panel As New uPanelGridFileEcoSun
@@ -301,7 +301,7 @@ Public Class EditPrehliadkaVTZV3
         ElseIf nazovStranky = Me.BXtraTabPagePoznamky.Name Then
             Dim panel As New RTFpanel
             page.AddUserControl(panel, Nothing)
-            Me.BindXpoRtfPanel(panel, NameOf(tObjekt.Poznamka))
+            Me.BindXpoRtfPanel(panel, NameOf(tPrehliadka.Poznamka))
 
         End If
     End Sub
@@ -457,11 +457,11 @@ Public Class EditPrehliadkaVTZV3
                     Select Case udajPrehliadky
                         Case enumUdajePrehliadky.Prehliadka
                             titleInZaldera += "Prehliadka"
-                        Case enumUdajePrehliadky.DruhVTZ
+                        Case enumUdajePrehliadky.Druh_VTZ
                             If Not oPomzariadenie Is Nothing Then
                                 titleInZaldera += oPomzariadenie.DruhVtz.ToString
                             End If
-                        Case enumUdajePrehliadky.DruhPrehliadky
+                        Case enumUdajePrehliadky.Druh_prehliadky
                             ' When the inspection comes from a definition, kind and executor are
                             ' taken from the definition, not from the inspection's own fields.
                             If Not EditObjectPrehliadka.DefiniciaPrehliadky Is Nothing Then
@@ -472,7 +472,7 @@ Public Class EditPrehliadkaVTZV3
                             Else
                                 If Not EditObjectPrehliadka.DruhPrehliadky Is Nothing Then titleInZaldera += EditObjectPrehliadka.DruhPrehliadky.Nazov
                             End If
-                        Case enumUdajePrehliadky.VykonavatelPrehliadky
+                        Case enumUdajePrehliadky.Vykonávateľ_prehliadky
                             If Not EditObjectPrehliadka.DefiniciaPrehliadky Is Nothing Then
                                 If Not EditObjectPrehliadka.DefiniciaPrehliadky.Definicia.VykonavatelPrehliadky _
                                 Is Nothing Then
@@ -482,11 +482,11 @@ Public Class EditPrehliadkaVTZV3
                                 If Not EditObjectPrehliadka.VykonavatelPrehliadky Is Nothing Then _
                                     titleInZaldera += EditObjectPrehliadka.VykonavatelPrehliadky.Vykonavatel
                             End If
-                        Case enumUdajePrehliadky.EvidencneCislo
+                        Case enumUdajePrehliadky.Evidenčné_číslo_zariadenia
                             If Not oPomzariadenie Is Nothing Then titleInZaldera += oPomzariadenie.EvidencneCislo
-                        Case enumUdajePrehliadky.NazovZariadenia
+                        Case enumUdajePrehliadky.Názov_zariadenia
                             If Not oPomzariadenie Is Nothing Then titleInZaldera += oPomzariadenie.Nazov
-                        Case enumUdajePrehliadky.Prevadzka
+                        Case enumUdajePrehliadky.Organizácia
                             If Not oPomzariadenie Is Nothing Then
                                 If Not oPomzariadenie.Organizacia Is Nothing Then
                                     titleInZaldera += oPomzariadenie.Organizacia.Nazov
@@ -498,7 +498,7 @@ Public Class EditPrehliadkaVTZV3
                     ' the part itself added no text. With separator " - ", slot 1 Prehliadka, slot
                     ' 2 EvidencneCislo 15 and slots 3 to 6 empty, the title is "Prehliadka - 15 -
                     ' ".
-                    If udajPrehliadky <> enumUdajePrehliadky.Ziadny _
+                    If udajPrehliadky <> enumUdajePrehliadky.Nič _
                         AndAlso j <> 6 Then titleInZaldera += DirectCast(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VtzOddelovacUdajov
                 End If
 
@@ -762,7 +762,7 @@ Public Class EditPrehliadkaVTZV3
         'nacitanie vsetkych definicii pre danu skupinu
         definicie = New XPCollectionSun(Of tCisDefiniciePrehliadky)(objekt.Session, _
             CriteriaOperator.Parse( _
-                String.Format("{0} = ? AND {1} = ?", NameOf(tObjektVtz.DruhVtz), "SkupinaVtz"), _
+                String.Format("{0} = ? AND {1} = ?", NameOf(tCisDefiniciePrehliadky.DruhVtz), "SkupinaVtz"), _
                 objekt.DruhVtz, zariadenie.Skupina))
 
         sort = New SortProperty(NameOf(tPrehliadka.Datum), DevExpress.Xpo.DB.SortingDirection.Ascending)

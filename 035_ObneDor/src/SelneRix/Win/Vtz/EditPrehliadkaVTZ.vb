@@ -484,7 +484,7 @@ Partial Public Class EditPrehliadkaVTZ
                     Dim lUdaj As enumUdajePrehliadky = CType(lValue, enumUdajePrehliadky)
 
                     Select Case lUdaj
-                        Case enumUdajePrehliadky.Nazov_prehliadky
+                        Case enumUdajePrehliadky.Prehliadka
                             dk = dk & "Prehliadka"
                         Case enumUdajePrehliadky.Druh_VTZ
                             If Not lZariadenie Is Nothing Then
@@ -502,7 +502,7 @@ Partial Public Class EditPrehliadkaVTZ
                                 dk = dk & Me.EditObjectPrehliadka.DruhPrehliadky.Nazov
                             End If
 
-                        Case enumUdajePrehliadky.Vykonavatel
+                        Case enumUdajePrehliadky.Vykonávateľ_prehliadky
 
                             If Not Me.EditObjectPrehliadka.DefiniciaPrehliadky Is Nothing Then
                                 If Not Me.EditObjectPrehliadka.DefiniciaPrehliadky.Definicia.VykonavatelPrehliadky Is Nothing Then
@@ -512,15 +512,15 @@ Partial Public Class EditPrehliadkaVTZ
                                 dk = dk & Me.EditObjectPrehliadka.VykonavatelPrehliadky.Vykonavatel
                             End If
 
-                        Case enumUdajePrehliadky.EvidencneCislo
+                        Case enumUdajePrehliadky.Evidenčné_číslo_zariadenia
                             If Not lZariadenie Is Nothing Then
                                 dk = dk & lZariadenie.EvidencneCislo
                             End If
-                        Case enumUdajePrehliadky.Skratka
+                        Case enumUdajePrehliadky.Názov_zariadenia
                             If Not lZariadenie Is Nothing Then
                                 dk = dk & lZariadenie.Nazov
                             End If
-                        Case enumUdajePrehliadky.Skratka_organizacie
+                        Case enumUdajePrehliadky.Organizácia
                             If Not lZariadenie Is Nothing Then
                                 If lZariadenie.Organizacia IsNot Nothing Then
                                     dk = dk & lZariadenie.Organizacia.Nazov
@@ -531,7 +531,7 @@ Partial Public Class EditPrehliadkaVTZ
                     ' A separator follows every filled slot except slot 6, even when its part came
                     ' out empty. For example, slots 1 and 2 with separator " - " give "Prehliadka
                     ' - ABC - ".
-                    If Not lUdaj = enumUdajePrehliadky.ziadny AndAlso Not xx = 6 Then
+                    If Not lUdaj = enumUdajePrehliadky.Nič AndAlso Not xx = 6 Then
                         dk = dk & DirectCast(AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.VtzOddelovacUdajov
                     End If
                 End If
