@@ -544,7 +544,7 @@ Public Class EditPlynoveVTZV3
 
                 SubFormZariadenieVTZ1.BTextEditEANEvidencneCislo.EditValue = CType(EditObjectZariadenie, tZariadenie).EvidencneCislo
 
-                Dim plneCislo As String = DataSpolFun.DoplnEanOver(EditUnitOfWork, CType(SubFormZariadenieVTZ1.BTextEditEANEvidencneCislo.EditValue, String), , {New Tuple(Of Type, String)(GetType(tZariadenie), "EvidencneCislo")})
+                Dim plneCislo As String = DataSpolFun.DoplnEanOver(EditUnitOfWork, CType(SubFormZariadenieVTZ1.BTextEditEANEvidencneCislo.EditValue, String), Nothing, {New Tuple(Of Type, String)(GetType(tZariadenie), "EvidencneCislo")})
                 If plneCislo IsNot Nothing Then
                     CType(EditObjectZariadenie, tZariadenie).EvidencneCislo = plneCislo
                     SubFormZariadenieVTZ1.BTextEditEANEvidencneCislo.EditValue = CType(EditObjectZariadenie, tZariadenie).EvidencneCislo

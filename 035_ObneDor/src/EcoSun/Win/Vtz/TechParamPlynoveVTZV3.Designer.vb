@@ -129,7 +129,7 @@ Partial Class TechParamPlynoveVTZV3
         Me.UPanelGridTechnickeParametre1.filteringUIContext = Nothing
         Me.UPanelGridTechnickeParametre1.FormatColumnsDict = Nothing
         Me.UPanelGridTechnickeParametre1.GridID = Nothing
-        Me.UPanelGridTechnickeParametre1.GridStatusBar = Fw.Win.uPanelGrid.GridEStatusBar.Minimum
+        Me.UPanelGridTechnickeParametre1.GridStatusBar = Fw.Win.GridStatusBarItems.Standard
         Me.UPanelGridTechnickeParametre1.IsLinqDatasource = False
         Me.UPanelGridTechnickeParametre1.jePrezeraciMod = False
         Me.UPanelGridTechnickeParametre1.KontrolovatChybneSumare = False

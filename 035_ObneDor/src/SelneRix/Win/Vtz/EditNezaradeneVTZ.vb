@@ -388,7 +388,7 @@ Public Class EditNezaradeneVTZ
                     EditObjectZariadenie.EvidencneCislo = cisloText
                     SubFormZariadenieVTZ1.BTextEditEANEvidencneCislo.EditValue = EditObjectZariadenie.EvidencneCislo
                     ' K cislu vybratemu z IdOrganizacie sa doplni kontrolna cislica EAN
-                    Dim cislo As String = DataSpolFun.DoplnEanOver(EditUnitOfWork, SubFormZariadenieVTZ1.BTextEditEANEvidencneCislo.EditValue.ToString,, New Tuple(Of Type, String)(GetType(tZariadenie), tZariadenie.Fields.EvidencneCislo.PropertyName))
+                    Dim cislo As String = DataSpolFun.DoplnEanOver(EditUnitOfWork, SubFormZariadenieVTZ1.BTextEditEANEvidencneCislo.EditValue.ToString, Nothing, New Tuple(Of Type, String)(GetType(tZariadenie), tZariadenie.Fields.EvidencneCislo.PropertyName))
 
                     ' If DoplnEanOver returns Nothing, the four digits without the check digit
                     ' remain the evidence number.
