@@ -212,6 +212,13 @@ Public Class tSkupinaVtz
             MyBase.New(propertyName)
         End Sub
 
+        ' s11 g035: the kind, as 035's device forms filter the groups (tSkupinaVtz.Fields.DruhVtz)
+        Public ReadOnly Property DruhVtz As OperandProperty
+            Get
+                Return New OperandProperty(GetNestedName("DruhVtz"))
+            End Get
+        End Property
+
         Public ReadOnly Property SkupinaKod As OperandProperty
             Get
                 Return New OperandProperty(GetNestedName(SkupinaKodFieldName))

@@ -318,11 +318,11 @@ Public Class EditPlynoveVTZ
                 uPanel.InitAsChildEdit(EditObject, tVtzZariadenie.Fields.ObsluhaZariadenia.PropertyName, Nothing, AplikaciaWin)
             Case BXtraTabPageMaterial.Name
                 Dim uPanel As New uPanelGridMaterial
-                uPanel.RokProperty = tPolozkaFlexiSchema.Fields.RokPolFS.PropertyName
+                uPanel.RokProperty = "RokPolFS"
                 uPanel.DC_Postfix = "material"
                 uPanel.ZakazEdit = True
                 page.AddPanel(uPanel, LayNew)
-                uPanel.InitAsChildEdit(EditObject, tFlexiSchema.Fields.PolFS.PropertyName, Nothing, AplikaciaWin)
+                uPanel.InitAsChildEdit(EditObject, "PolFS", Nothing, AplikaciaWin)
 
         End Select
     End Sub

@@ -238,13 +238,13 @@ Public Class EditNezaradeneVTZ
             Case BXtraTabPageMaterial.Name
                 'materialy zariadenia
                 Dim PanelGridMaterial As New uPanelGridMaterial With {
-                    .RokProperty = tVtzMaterialBase.Fields.RokPolFS.PropertyName,
+                    .RokProperty = "RokPolFS",
                     .DC_Postfix = "material",
                     .ZakazEdit = True
                     }
 
                 page.AddPanel(PanelGridMaterial, LayNew)
-                PanelGridMaterial.InitAsChildEdit(EditObject, tVtzZariadenie.Fields.PolFS.PropertyName,, AplikaciaWin, True)
+                PanelGridMaterial.InitAsChildEdit(EditObject, "PolFS",, AplikaciaWin, True)
         End Select
     End Sub
 
