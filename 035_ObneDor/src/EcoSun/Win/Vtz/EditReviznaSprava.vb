@@ -143,11 +143,11 @@ Public Class EditReviznaSprava
         End If
 
         If jeHromadnaRS Then
-            RevSpravaCollection = PripravHromadnuReviznuSpravu(EditUnitOfWork, AplikaciaData, EditCollectionPrehliadky, lHromadnaPrehliadka)
+            RevSpravaCollection = PripravHromadnuReviznuSpravu.PripravKapitoly(EditUnitOfWork, AplikaciaData, EditCollectionPrehliadky, lHromadnaPrehliadka)
         ElseIf jeVytah Then
-            RevSpravaCollection = PripravReviznuSpravuVytah(AplikaciaData, lAktualnaPrehliadka)
+            RevSpravaCollection = PripravReviznuSpravuVytah.am(AplikaciaData, lAktualnaPrehliadka, False, Nothing)
         Else
-            RevSpravaCollection = PripravReviznuSpravu(AplikaciaData, lAktualnaPrehliadka)
+            RevSpravaCollection = PripravReviznuSpravu.PripravReviznuSpravu(AplikaciaData, lAktualnaPrehliadka, False, Nothing)
         End If
 
         If RevSpravaCollection Is Nothing Then

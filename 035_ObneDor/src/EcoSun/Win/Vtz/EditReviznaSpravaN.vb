@@ -177,10 +177,10 @@ Public Class EditReviznaSpravaN
         End If
 
         If jeHromadnaRS Then
-            RevSpravaCollection = PripravHromadnuReviznuSpravu.PripravHromadnuReviznuSpravu(EditUnitOfWork, AplikaciaData, EditCollectionPrehliadky, lHromadnaPrehliadka)
+            RevSpravaCollection = PripravHromadnuReviznuSpravu.PripravKapitoly(EditUnitOfWork, AplikaciaData, EditCollectionPrehliadky, lHromadnaPrehliadka)
         Else
             If jeVytah Then
-                RevSpravaCollection = PripravReviznuSpravuVytah.PripravReviznuSpravuVytah(AplikaciaData, lAktualnaPrehliadka, False, Nothing)
+                RevSpravaCollection = PripravReviznuSpravuVytah.am(AplikaciaData, lAktualnaPrehliadka, False, Nothing)
             Else
                 RevSpravaCollection = PripravReviznuSpravu.PripravReviznuSpravu(AplikaciaData, lAktualnaPrehliadka, False, Nothing)
             End If
