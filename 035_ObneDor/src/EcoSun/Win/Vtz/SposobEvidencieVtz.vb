@@ -41,4 +41,10 @@ Namespace EcoSun.Win.Vtz
         FenveTec = 1
         ZalveZo = 2
     End Enum
+    ' s11 g035: tNastaveniaEcoSunUzivatel.VtzSablonyFormat, the report templates' format (PripravReviznuSpravuVytah: 0 stores
+    ' RTF, any other value DOCX), under the name EditReviznaSprava gives it
+    Public Enum EnumVTZSablonyFormat
+        RTF = 0
+        DOCX = 1
+    End Enum
 End Namespace
