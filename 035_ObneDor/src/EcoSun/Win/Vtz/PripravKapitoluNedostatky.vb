@@ -39,11 +39,11 @@ Namespace EcoSun.Win.Vtz
                         ' If the type matches none of these cases, the text from the previous
                         ' defect is kept.
                         Select Case lDruh.TypTerminuOdstranenia
-                            Case EnumDruhNedostatkuTermin.Z_textu_Opatrenia
+                            Case enumTypTerminuOdstranenia.V_texte_opatrenia
                                 lMiestoOdstranenia = " - v texte opatrenia"
-                            Case EnumDruhNedostatkuTermin.Pred_prevadzkou
+                            Case enumTypTerminuOdstranenia.Pred_uvedením_do_prevádzky
                                 lMiestoOdstranenia = " - pred uvedením do prevádzky"
-                            Case EnumDruhNedostatkuTermin.Pevne
+                            Case enumTypTerminuOdstranenia.K_dátumu
                                 lMiestoOdstranenia = " - do " & lNedostatok.TerminOdstranenia.ToString("dd.MM.yyyy")
                         End Select
 
@@ -98,11 +98,11 @@ Namespace EcoSun.Win.Vtz
 
                         lDruh = lAktNed.DruhNedostatku
                         Select Case lDruh.TypTerminuOdstranenia
-                            Case EnumDruhNedostatkuTermin.Z_textu_Opatrenia
+                            Case enumTypTerminuOdstranenia.V_texte_opatrenia
                                 lMiestoOdstranenia = " - v texte opatrenia"
-                            Case EnumDruhNedostatkuTermin.Pred_prevadzkou
+                            Case enumTypTerminuOdstranenia.Pred_uvedením_do_prevádzky
                                 lMiestoOdstranenia = " - pred uvedením do prevádzky"
-                            Case EnumDruhNedostatkuTermin.Pevne
+                            Case enumTypTerminuOdstranenia.K_dátumu
                                 lMiestoOdstranenia = " - do " & lAktNed.TerminOdstranenia.ToString("dd.MM.yyyy")
                         End Select
 
@@ -118,11 +118,11 @@ Namespace EcoSun.Win.Vtz
                             ' than stored. It uses the same mapping as above, so both texts are
                             ' compared on equal terms.
                             Select Case lPrevDruh.TypTerminuOdstranenia
-                                Case EnumDruhNedostatkuTermin.Z_textu_Opatrenia
+                                Case enumTypTerminuOdstranenia.V_texte_opatrenia
                                     lPrevMiestoOdstranenia = " - v texte opatrenia"
-                                Case EnumDruhNedostatkuTermin.Pred_prevadzkou
+                                Case enumTypTerminuOdstranenia.Pred_uvedením_do_prevádzky
                                     lPrevMiestoOdstranenia = " - pred uvedením do prevádzky"
-                                Case EnumDruhNedostatkuTermin.Pevne
+                                Case enumTypTerminuOdstranenia.K_dátumu
                                     lPrevMiestoOdstranenia = " - do " & lPrevNed.TerminOdstranenia.ToString("dd.MM.yyyy")
                             End Select
 
