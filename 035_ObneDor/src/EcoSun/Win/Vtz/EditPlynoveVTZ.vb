@@ -318,11 +318,11 @@ Public Class EditPlynoveVTZ
                 uPanel.InitAsChildEdit(EditObject, tVtzZariadenie.Fields.ObsluhaZariadenia.PropertyName, Nothing, AplikaciaWin)
             Case BXtraTabPageMaterial.Name
                 Dim uPanel As New uPanelGridMaterial
-                uPanel.RokProperty = tPolozkaFlexiSchema.Fields.RokPolFS.PropertyName
+                uPanel.RokProperty = "RokPolFS"
                 uPanel.DC_Postfix = "material"
                 uPanel.ZakazEdit = True
                 page.AddPanel(uPanel, LayNew)
-                uPanel.InitAsChildEdit(EditObject, tFlexiSchema.Fields.PolFS.PropertyName, Nothing, AplikaciaWin)
+                uPanel.InitAsChildEdit(EditObject, "PolFS", Nothing, AplikaciaWin)
 
         End Select
     End Sub
@@ -365,7 +365,7 @@ Public Class EditPlynoveVTZ
 
             ' The connected-devices tab is hidden only for kind Elektrina_kotol, where the
             ' electric device kind field is shown instead.
-            If EditObjectZariadenie.DruhVtz = EnumDruhVTZ.Elektrina_kotol Then
+            If EditObjectZariadenie.DruhVtz = EnumDruhVTZ.Elektrické Then
                 LayoutControlGroupPripojeneZariadenia.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                 SubFormZariadenieVTZ1.LayoutControlItemDruhElektrickehoZariadenia.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             Else

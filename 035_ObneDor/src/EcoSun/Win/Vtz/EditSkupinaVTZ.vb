@@ -55,7 +55,7 @@ Public Class EditSkupinaVTZ : Inherits _frmEditDetail
     End Property
 
     Private Sub InitProperties()
-        BCheckedComboBoxEditSuborySablony.Adresar = AplikaciaData.Cesty.UsersDir("Protokoly")
+        BCheckedComboBoxEditSuborySablony.Adresar = AplikaciaData.Cesty.UsersDir("Protokoly", True)
         BEnumGridLookUpEditDruhVTZ.SetParams(Me, "DruhVtz", GetType(EnumDruhVTZ))
         BEnumGridLookUpEditTypElektrickehoZariadenia.SetParams(me, "TypZariadeniaElektricke", GetType(EnumTypCiselnika))
         BindXpoTextEdit(BTextEditSkupinaKod, tSkupinaVtz.Fields.SkupinaKod.PropertyName)
@@ -89,7 +89,7 @@ Public Class EditSkupinaVTZ : Inherits _frmEditDetail
         Select Case CType(EditObject, tSkupinaVtz).DruhVtz
             Case 0
                 LayoutControlItem6.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-            Case EnumDruhVTZ.Osetrenie
+            Case EnumDruhVTZ.Elektrické
                 LayoutControlItem6.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             Case Else
                 BEnumGridLookUpEditTypElektrickehoZariadenia.Enabled = False

@@ -39,7 +39,7 @@ Public Class TlacakVtz1
 
         Me.InitializeComponent()
 
-        TypTlacenia = eTypTlaceniaTlacak.Alfabeticky
+        TypTlacenia = eTypTlaceniaTlacak.Report
         ' Gives the panel its own unit of work. Every query and collection built in this class
         ' goes through Uow.
         Me.Uow = New UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
@@ -51,7 +51,7 @@ Public Class TlacakVtz1
     ''' so callers cannot tell from the result whether a report was produced.
     ''' </summary>
     Public Overloads Overrides Function Tlac(ByVal odkial As eGroupNastavenieTlace, ByVal cotlacim As eTypTlace) As Boolean
-        Dim RepHelper As New ReportHelperEcoSun(Me, eIDTlacitka.TlacitkoTlacitZostavy)
+        Dim RepHelper As New ReportHelperEcoSun(Me, {eIDTlacitka.TlacitkoTlacitZostavy})
 
         tempDirectory = oAplikaciaWin.AplikaciaData.Cesty.DefaultDir(Fw.Base.Cesty.eTypDefault.DefaultTmp, EnumDefDir.Lokalny)
         Dim rpar As New ReportParObjEcoSun
@@ -180,7 +180,7 @@ Public Class TlacakVtz1
     End Function
 
     Public Overloads Overrides Sub ChcemPridatVlastne()
-        If oTlacakTree.TypStav = eTypStav.Vlastne Then
+        If oTlacakTree.TypStav = eTypStav.MaVlastne Then
         End If
 
     End Sub
@@ -279,7 +279,7 @@ Public Class TlacakVtz1
                 ' spliced into the criteria text, and only the device and state go in as
                 ' parameters. Only finished inspections in state UzatvoreneVV match.
                 lOznacenePrehliadky = New XPCollectionSun(Of tPrehliadka)(Uow, _
-                                                            CriteriaOperator.Parse(String.Format("({0} = ? )", VtzHelper.GetColumnNameOfPrehliadka(lOznacenyObjekt.ClassInfo.Table.Name, "prehliadkacolumnname")) & " AND Dokoncene = True AND StavReviznejSpravy = ?", lOznacenyObjekt, EnumStavReviznejSpravy.UzatvoreneVV), lSortPrehliadka)
+                                                            CriteriaOperator.Parse(String.Format("({0} = ? )", VtzHelper.GetColumnNameOfPrehliadka(lOznacenyObjekt.ClassInfo.Table.Name, "prehliadkacolumnname")) & " AND Dokoncene = True AND StavReviznejSpravy = ?", lOznacenyObjekt, EnumStavReviznejSpravy.Uzavretá), lSortPrehliadka)
                 If lOznacenePrehliadky.Count > 0 Then
                     ' Sorting by Datum descending puts the newest closed inspection at index 0, so
                     ' older closed reports of the same device are never shown.
