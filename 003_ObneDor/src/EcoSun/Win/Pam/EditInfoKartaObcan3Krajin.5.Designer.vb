@@ -7,8 +7,8 @@ Partial Class EditInfoKartaObcan3Krajin
     Friend WithEvents BTextEditZamestnanec As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents lciZamestnanec As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents panelAdresaTrvalyPobytZahranicie As ObneDor.EcoSun.Win.Pam.uPanelAdresaPamZahr
-    Friend WithEvents panelAdresaPobytuSR As ObneDor.EcoSun.Win.Pam.uPanelAdresaPam
+    Friend WithEvents panelAdresaTrvalyPobytZahranicie As ObneDor.EcoSun.Win.uPanelAdresaPamZahr
+    Friend WithEvents panelAdresaPobytuSR As ObneDor.EcoSun.Win.uPanelAdresaPam
     Friend WithEvents BTextEditCisloCestovnehoPasu As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents lciCisloCestovnehoPasu As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents lcgAdresaPobytuSR As ObneDor.Fw.Win.bLayoutControlGroup
@@ -36,7 +36,7 @@ Partial Class EditInfoKartaObcan3Krajin
     Friend WithEvents lci As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BTextEditSidloVlastna As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents lciSidloVlastna As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents panelAdresaPamAdresaMiestaVykonu As ObneDor.EcoSun.Win.Pam.uPanelAdresaPam
+    Friend WithEvents panelAdresaPamAdresaMiestaVykonu As ObneDor.EcoSun.Win.uPanelAdresaPam
     Friend WithEvents lcgAdresaMiestaVykonu As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents BLayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BSearchLookUpEditXnoVykonZamtel As ObneDor.Fw.Win.bSearchLookUpEditXno
@@ -48,7 +48,7 @@ Partial Class EditInfoKartaObcan3Krajin
     Friend WithEvents lciVykonIcoZamtel As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents lciVykonSkNace As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents lciVykonZamtel As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents PanelAdresaPamVykonAdresaMiesta As ObneDor.EcoSun.Win.Pam.uPanelAdresaPam
+    Friend WithEvents PanelAdresaPamVykonAdresaMiesta As ObneDor.EcoSun.Win.uPanelAdresaPam
     Friend WithEvents lciAdresaMiestaVykonu As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BTextEditVykonSidlo As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents lciVykonOrgSidlo As ObneDor.Fw.Win.bLayoutControlItem

@@ -29,13 +29,13 @@ Partial Class EditInfoKartaObcanEU
         Me.GridView2 = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.BTextEditInfoVykonVyslanie = New ObneDor.Fw.Win.bTextEdit()
         Me.BTextEditVykonSidlo = New ObneDor.Fw.Win.bTextEdit()
-        Me.PanelAdresaPamVykonAdresaMiesta = New ObneDor.EcoSun.Win.Pam.uPanelAdresaPam()
+        Me.PanelAdresaPamVykonAdresaMiesta = New ObneDor.EcoSun.Win.uPanelAdresaPam()
         Me.BSearchLookUpEditXnoVykonZamtel = New ObneDor.Fw.Win.bSearchLookUpEditXno()
         Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.BSearchLookUpEditXnoVykonSkNace = New ObneDor.Fw.Win.bSearchLookUpEditXno()
         Me.BSearchLookUpEditXno1View = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.BTextEditVykonIcoZamtel = New ObneDor.Fw.Win.bTextEdit()
-        Me.panelAdresaPamAdresaMiestaVykonu = New ObneDor.EcoSun.Win.Pam.uPanelAdresaPam()
+        Me.panelAdresaPamAdresaMiestaVykonu = New ObneDor.EcoSun.Win.uPanelAdresaPam()
         Me.BTextEditSidloVlastna = New ObneDor.Fw.Win.bTextEdit()
         Me.BTextEditOranizaciaVlastna = New ObneDor.Fw.Win.bTextEdit()
         Me.BTextEditICO = New ObneDor.Fw.Win.bTextEdit()
@@ -45,8 +45,8 @@ Partial Class EditInfoKartaObcanEU
         Me.BDateEditDobaUrcita = New ObneDor.Fw.Win.bDateEdit()
         Me.BDateEditZaciatok = New ObneDor.Fw.Win.bDateEdit()
         Me.BRadioGroupNajvyssieVzdelanie = New ObneDor.Fw.Win.bRadioGroup()
-        Me.panelAdresaTrvalyPobytZahranicie = New ObneDor.EcoSun.Win.Pam.uPanelAdresaPamZahr()
-        Me.panelAdresaPobytuSR = New ObneDor.EcoSun.Win.Pam.uPanelAdresaPam()
+        Me.panelAdresaTrvalyPobytZahranicie = New ObneDor.EcoSun.Win.uPanelAdresaPamZahr()
+        Me.panelAdresaPobytuSR = New ObneDor.EcoSun.Win.uPanelAdresaPam()
         Me.BTextEditCisloCestovnehoPasu = New ObneDor.Fw.Win.bTextEdit()
         Me.BTextEditCisloPobytPreukazEU = New ObneDor.Fw.Win.bTextEdit()
         Me.BTextEditCisloIdentifikacnejKarty = New ObneDor.Fw.Win.bTextEdit()
@@ -1131,8 +1131,8 @@ Partial Class EditInfoKartaObcanEU
     Friend WithEvents BTextEditZamestnanec As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents lciZamestnanec As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents panelAdresaTrvalyPobytZahranicie As ObneDor.EcoSun.Win.Pam.uPanelAdresaPamZahr
-    Friend WithEvents panelAdresaPobytuSR As ObneDor.EcoSun.Win.Pam.uPanelAdresaPam
+    Friend WithEvents panelAdresaTrvalyPobytZahranicie As ObneDor.EcoSun.Win.uPanelAdresaPamZahr
+    Friend WithEvents panelAdresaPobytuSR As ObneDor.EcoSun.Win.uPanelAdresaPam
     Friend WithEvents BTextEditCisloCestovnehoPasu As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents BTextEditCisloPobytPreukazEU As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents BTextEditCisloIdentifikacnejKarty As ObneDor.Fw.Win.bTextEdit
@@ -1164,7 +1164,7 @@ Partial Class EditInfoKartaObcanEU
     Friend WithEvents lci As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BTextEditSidloVlastna As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents lciSidloVlastna As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents panelAdresaPamAdresaMiestaVykonu As ObneDor.EcoSun.Win.Pam.uPanelAdresaPam
+    Friend WithEvents panelAdresaPamAdresaMiestaVykonu As ObneDor.EcoSun.Win.uPanelAdresaPam
     Friend WithEvents lcgAdresaMiestaVykonu As ObneDor.Fw.Win.bLayoutControlGroup
     Friend WithEvents BLayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BSearchLookUpEditXnoVykonZamtel As ObneDor.Fw.Win.bSearchLookUpEditXno
@@ -1176,7 +1176,7 @@ Partial Class EditInfoKartaObcanEU
     Friend WithEvents lciVykonIcoZamtel As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents lciVykonSkNace As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents lciVykonZamtel As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents PanelAdresaPamVykonAdresaMiesta As ObneDor.EcoSun.Win.Pam.uPanelAdresaPam
+    Friend WithEvents PanelAdresaPamVykonAdresaMiesta As ObneDor.EcoSun.Win.uPanelAdresaPam
     Friend WithEvents lciAdresaMiestaVykonu As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BTextEditVykonSidlo As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents lciVykonOrgSidlo As ObneDor.Fw.Win.bLayoutControlItem

@@ -1,7 +1,7 @@
 Namespace EcoSun.Win.Pam
 Partial Class TlacakELDP
 
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponentPart12()

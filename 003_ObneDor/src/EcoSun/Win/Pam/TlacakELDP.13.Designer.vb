@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Pam
 Partial Public Class TlacakELDP
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
 
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem

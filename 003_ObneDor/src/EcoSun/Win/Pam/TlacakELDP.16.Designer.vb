@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Pam
 Partial Class TlacakELDP
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     Friend WithEvents BTextEditP2P_Ico As ObneDor.Fw.Win.bTextEdit
     Friend WithEvents BLCGroupPrijimatel2p As ObneDor.Fw.Win.bLayoutControlGroup

@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Pam
 Partial Class TlacakELDP
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     Friend WithEvents BLayoutControlItem14 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BLayoutControlItem15 As ObneDor.Fw.Win.bLayoutControlItem

@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Pam
 Partial Public Class TlacakELDP
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     'Poznámka: Nasledujúca procedúra je vyžadovaná pre Windows Form Designer
     'Je možné ju upravovať pomocou Windows Form Designer.  

@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Pam
 Partial Class TlacakELDP
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart9()

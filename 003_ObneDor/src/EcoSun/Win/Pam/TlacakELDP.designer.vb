@@ -1,7 +1,7 @@
 Namespace EcoSun.Win.Pam
 Partial Class TlacakELDP
 
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     'Poznámka Návrhár formulárov vyžaduje nasledujúcu deklaráciu procedúry
     'Môžete ju upraviť pomocou návrhára formulárov.

@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Pam
 Partial Class TlacakHlasenieRZD
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     Friend WithEvents BCheckEditVytvoritXML As Fw.Win.bCheckEdit
 

@@ -4,7 +4,7 @@ Imports ObneDor.EcoSun.Data
 Namespace EcoSun.Win.Pam
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class TlacakHlasenieRZD
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     ''' <summary>
     ''' Container for nonvisual components, released together with the window in Dispose.

@@ -3,7 +3,7 @@ Imports ObneDor.EcoSun.Data
 
 Namespace EcoSun.Win.Pam
 Partial Public Class TlacakPracZmluvy
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
 #Region ":Konstruktor triedy TlacakPracZmluvy"
 

@@ -5,7 +5,7 @@ Imports System.Drawing.Printing
 Imports System.Drawing.Design
 Namespace EcoSun.Win.Pam
 Partial Public Class TlacakPrevodnyPrikaz
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
 
     ''' <summary>

@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Pam
 Partial Public Class TlacakPrevodnyPrikaz
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     'NOTE: The following procedure is required by Windows Form Designer
     'It can be modified using Windows Form Designer.  

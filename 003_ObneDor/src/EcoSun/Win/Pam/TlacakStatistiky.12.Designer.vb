@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Pam
 Partial Class TlacakStatistiky
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     Friend WithEvents BSimpleButtonNapocitaj As ObneDor.Fw.Win.bSimpleButton
     Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem

@@ -2,7 +2,7 @@ Imports ObneDor.Fw.Win
 
 Namespace EcoSun.Win.Pam
 Partial Public Class TlacakStatistiky
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     Friend WithEvents BCalcEditRiadok53 As bCalcEdit
     Friend WithEvents BCalcEditRiadok52 As bCalcEdit

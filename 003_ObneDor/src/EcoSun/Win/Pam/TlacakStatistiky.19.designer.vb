@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Pam
 Partial Class TlacakStatistiky
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     Friend WithEvents BLayoutControlItem159 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents BLayoutControlItem160 As ObneDor.Fw.Win.bLayoutControlItem

@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Pam
     Partial Public Class TlacakStatistiky
-        Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+        Inherits ObneDor.EcoSun.Win.TlacakEcoSun
         <System.Diagnostics.DebuggerStepThrough()>
         Private Sub InitializeComponentPart6()
             CType(Me.BLayoutControlItem92, DevExpress.XtraLayout.BaseLayoutItem).Location = New System.Drawing.Point(463, 0)

@@ -1,6 +1,6 @@
 Namespace EcoSun.Win.Pam
 Partial Class TlacakVykazySP
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
     Friend WithEvents BCalcEditMesiac As Fw.Win.bCalcEdit
     Friend WithEvents LayoutControlItem7 As Fw.Win.bLayoutControlItem

@@ -5,7 +5,7 @@ Imports ObneDor.EcoSun.Data
 Imports DevExpress.Data.Filtering
 Namespace EcoSun.Win.Pam
 Partial Public Class TlacakVykazyZP
-    Inherits ObneDor.EcoSun.Win.Pam.TlacakEcoSun
+    Inherits ObneDor.EcoSun.Win.TlacakEcoSun
 
 #Region "Deklaracie"
 

@@ -1,6 +1,6 @@
 Imports DevExpress.Data.Filtering
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class EditInfoKartaObcan3Krajin
     Inherits Fw.Win._frmEditDetail
 

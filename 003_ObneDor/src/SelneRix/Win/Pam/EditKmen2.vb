@@ -5,7 +5,7 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class EditKmen2
     Inherits ObneDor.Fw.Win._frmEditDetail
 

@@ -15,7 +15,7 @@ Imports DevExpress.XtraLayout
 
 #End Region
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class EditPracovnyPomer2
     Inherits ObneDor.Fw.Win._frmEditDetail
 

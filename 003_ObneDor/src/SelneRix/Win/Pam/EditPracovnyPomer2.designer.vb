@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Class EditPracovnyPomer2
     Inherits ObneDor.Fw.Win._frmEditDetail
 

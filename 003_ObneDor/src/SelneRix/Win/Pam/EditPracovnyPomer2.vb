@@ -5,7 +5,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 
 Partial Public Class EditPracovnyPomer2
     Inherits _frmEditDetail

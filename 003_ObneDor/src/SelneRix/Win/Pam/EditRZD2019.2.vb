@@ -5,7 +5,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Win
 Imports ObneDor.Fw.Data
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class EditRZD2019
     Inherits ObneDor.Fw.Win._frmEditDetail
 

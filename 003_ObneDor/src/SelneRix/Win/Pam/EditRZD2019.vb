@@ -5,7 +5,7 @@ Imports DevExpress.XtraTreeList
 Imports ObneDor.SelneRix.Win.Pu
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 
 Partial Public Class EditRZD2019
     Inherits ObneDor.Fw.Win._frmEditDetail

@@ -2,7 +2,7 @@ Imports Microsoft.VisualBasic
 Imports DevExpress.XtraGrid.Views.Grid
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Base
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class EditRZD2023
     Inherits ObneDor.Fw.Win._frmEditDetail
 

@@ -1,5 +1,5 @@
 Imports ObneDor.Fw.Win
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Class EditRZD2025
     Inherits ObneDor.Fw.Win._frmEditDetail
 

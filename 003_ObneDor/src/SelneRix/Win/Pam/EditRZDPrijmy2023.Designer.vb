@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Class EditRZDPrijmy2023
     Inherits ObneDor.Fw.Win._frmEditDetail
 

@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class EditRegistracnyListFO
     Inherits Fw.Win._frmEditDetail
 

@@ -6,7 +6,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Base
 Imports DevExpress.XtraEditors
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Public Class EditStatZdravotPostih
 
     Private lRok As Integer

@@ -6,7 +6,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 Imports ObneDor.SelneRix.Data
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 
 Partial Public Class ExportToFDFPam
     Inherits MainExportToFDFPam

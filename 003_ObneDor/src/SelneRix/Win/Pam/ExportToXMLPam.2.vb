@@ -9,7 +9,7 @@ Imports System.Xml
 Imports System.IO
 Imports System.Xml.Serialization
 Imports ObneDor.SelneRix.Data.mvpp2026
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class ExportToXMLPam
     Public uow As UnitOfWorkSun
     Public lAktualnyMesiac As String

@@ -8,7 +8,7 @@ Imports System.Xml
 Imports DevExpress.Xpo
 
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
     ''' <summary>
     ''' classa pre export do XML pre ESD
     ''' </summary>

@@ -9,7 +9,7 @@ Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
 Imports ObneDor.SelneRix.Win.Pam
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class ExportToXMLPam
 
 

@@ -14,7 +14,7 @@ Imports ObneDor.Fw.Win
 Imports ObneDor.Fw.Win.Builders
 Imports ObneDor.SelneRix.Win
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class ExportToXMLPam
 
 	Public Shared Function NaplnIbaPreOktober2026(ByVal lPracPomer As tPamPracovnyPomer, listPMV As List(Of tPamMzdyVypocet), listPMVP As List(Of tPamMzdyVypocetPolozky)) As t_oktober

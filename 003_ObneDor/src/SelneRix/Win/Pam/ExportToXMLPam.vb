@@ -7,7 +7,7 @@ Imports ObneDor.Fw.Base
 Imports DevExpress.XtraSpreadsheet.Commands
 Imports ObneDor.SelneRix.Data.VystupneSuboroveFormulare.v2022
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
     Partial Public Class ExportToXMLPam
 
         Public MainCollection As XPCollectionSun

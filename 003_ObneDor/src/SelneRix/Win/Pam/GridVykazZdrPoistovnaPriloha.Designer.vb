@@ -22,7 +22,7 @@ Partial Class GridVykazZdrPoistovnaPriloha
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.BLayoutControl1 = New Fw.Win.bLayoutControl()
-        Me.UPanelGridPrilohaVykazuZP1 = New ObneDor.SelneRix.Win.Pam.uPanelGridPrilohaVykazuZP()
+        Me.UPanelGridPrilohaVykazuZP1 = New ObneDor.EcoSun.Win.Pam.uPanelGridPrilohaVykazuZP()
         Me.Root = New Fw.Win.bLayoutControlGroup()
         Me.BLayoutControlItem1 = New Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()

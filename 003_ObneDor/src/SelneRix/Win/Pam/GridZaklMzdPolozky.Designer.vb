@@ -23,7 +23,7 @@ Partial Class GridZaklMzdPolozky
         Me.components = New System.ComponentModel.Container()
         Me.BLayoutControl1 = New Fw.Win.bLayoutControl()
         Me.Root = New Fw.Win.bLayoutControlGroup()
-        Me.UPanelGridZaklMzdPolozky1 = New ObneDor.SelneRix.Win.Pam.uPanelGridZaklMzdPolozky()
+        Me.UPanelGridZaklMzdPolozky1 = New ObneDor.EcoSun.Win.Pam.uPanelGridZaklMzdPolozky()
         Me.BLayoutControlItem1 = New Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BLayoutControl1.SuspendLayout()

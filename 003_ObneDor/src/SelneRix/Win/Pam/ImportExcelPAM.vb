@@ -25,7 +25,7 @@ Imports ObneDor.SelneRix.Win.Pdm.ImportExcelPDM
 ''' <remarks></remarks>
 
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Class ImportExcelPAM
     Inherits ImportExcel
     ''' <summary>

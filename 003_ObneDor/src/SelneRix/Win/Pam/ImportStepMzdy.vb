@@ -3,7 +3,7 @@ Imports ObneDor.SelneRix.Win
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
     Partial Public Class ImportStepMzdy
         Private ReadOnly Konfiguracia As Nastavenia
         Private ReadOnly Zaznamy As Dictionary(Of String, Zaznam)

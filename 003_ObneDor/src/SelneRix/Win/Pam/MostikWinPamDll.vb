@@ -11,7 +11,7 @@ Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
   ''' <summary>
   ''' Windows side of the PAM module: menu windows, form bindings, numbered actions, printing, the
   ''' meal-card export and embedded codebook grids.

@@ -4,7 +4,7 @@ Imports DevExpress.Utils.Menu
 Imports DevExpress.XtraEditors.Controls
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class TlacakELDP
     Inherits TlacakSelneRix
 

@@ -18,7 +18,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.SelneRix.Win.Pu
 Imports DevExpress.XtraBars
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class TlacakELDP
     Inherits TlacakSelneRix
 

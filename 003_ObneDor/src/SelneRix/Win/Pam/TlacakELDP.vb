@@ -9,7 +9,7 @@ Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
 Imports ObneDor.Fw.Base.Subory
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class TlacakELDP
     Inherits TlacakSelneRix
 

@@ -1,6 +1,6 @@
 Imports ObneDor.SelneRix.Data
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 
 Partial Public Class TlacakHlasenieRZD
     Inherits TlacakSelneRix

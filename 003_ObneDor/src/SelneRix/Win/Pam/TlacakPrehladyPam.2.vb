@@ -6,7 +6,7 @@ Imports ObneDor.SelneRix.Win.Pu
 Imports ObneDor.Fw.Win
 Imports DevExpress.Xpo
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class TlacakPrehladyPam
     Inherits TlacakSelneRix
 

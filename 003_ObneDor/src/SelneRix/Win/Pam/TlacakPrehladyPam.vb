@@ -1,6 +1,6 @@
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class TlacakPrehladyPam
     Inherits TlacakSelneRix
 

@@ -2,7 +2,7 @@ Imports DevExpress.Data.Filtering, DevExpress.XtraEditors.Controls
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Win, ObneDor.Fw.Data, ObneDor.SelneRix.Data, ObneDor.SelneRix.Win
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class TlacakPrevodnyPrikaz
     Inherits TlacakSelneRix
 

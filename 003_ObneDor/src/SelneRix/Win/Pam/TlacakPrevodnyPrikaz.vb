@@ -2,7 +2,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class TlacakPrevodnyPrikaz
     Inherits TlacakSelneRix
 

@@ -44,7 +44,7 @@ Partial Class ViewPriemer
         Me.BTextEdit5 = New ObneDor.Fw.Win.bTextEdit()
         Me.BTextEdit6 = New ObneDor.Fw.Win.bTextEdit()
         Me.XtraTabPage4 = New ObneDor.Fw.Win.bXtraTabPage()
-        Me.UPanelGridKvartalneOdmeny1 = New ObneDor.SelneRix.Win.Pam.uPanelGridKvartalneOdmeny()
+        Me.UPanelGridKvartalneOdmeny1 = New ObneDor.EcoSun.Win.Pam.uPanelGridKvartalneOdmeny()
         Me.Button1 = New ObneDor.Fw.Win.bSimpleButton()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem8 = New ObneDor.Fw.Win.bLayoutControlItem()
@@ -570,7 +570,7 @@ Partial Class ViewPriemer
     Friend WithEvents XtraTabPage3 As Fw.Win.bXtraTabPage
     Friend WithEvents XtraTabPage4 As Fw.Win.bXtraTabPage
     Friend WithEvents LayoutControlItem1 As Fw.Win.bLayoutControlItem
-    Friend WithEvents UPanelGridKvartalneOdmeny1 As ObneDor.SelneRix.Win.Pam.uPanelGridKvartalneOdmeny
+    Friend WithEvents UPanelGridKvartalneOdmeny1 As ObneDor.EcoSun.Win.Pam.uPanelGridKvartalneOdmeny
     Friend WithEvents BLabel13 As Fw.Win.bLabel
 End Class
 End Namespace

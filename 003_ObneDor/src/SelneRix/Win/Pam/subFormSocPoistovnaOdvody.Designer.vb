@@ -1,6 +1,6 @@
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class subFormSocPoistovnaOdvody
     Inherits ObneDor.Fw.Win.bPanelData

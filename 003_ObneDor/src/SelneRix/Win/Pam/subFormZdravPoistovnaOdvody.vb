@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 ''' <summary>
 ''' All controls and layout live in the designer-generated partial class.
 ''' </summary>

@@ -15,7 +15,7 @@ Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraGrid.Views.Base
 Imports ObneDor.SelneRix.Data
 Imports ObneDor.SelneRix.Win.Pam
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class uPanelGridParametreOsoby
     Inherits uPanelGrid

@@ -5,7 +5,7 @@ Imports DevExpress.XtraGrid.Views.Grid.ViewInfo
 Imports ObneDor.SelneRix.Data
 Imports ObneDor.SelneRix.Win.Pu
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Public Class uPanelGridParametreOsoby
 
     Public VyberZamestnanec As VyberOsobaHelper

@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class uPanelGridPlanovacieKalendare
     Inherits ObneDor.Fw.Win.uPanelGrid

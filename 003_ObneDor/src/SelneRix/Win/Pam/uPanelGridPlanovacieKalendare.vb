@@ -3,7 +3,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.SelneRix.Win
 Imports ObneDor.Fw.Base
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Public Class uPanelGridPlanovacieKalendare
     Dim lKalendar As tPlanovacieKalendare = Nothing
     Private Sub BarButtonGenerovanieZmien_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonGenerovanieZmien.ItemClick

@@ -5,7 +5,7 @@ Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
 Imports ObneDor.SelneRix.Data
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Public Class uPanelGridPracovnyPomer
     Public Sub New()
         ' This call is required by the Windows Form Designer.

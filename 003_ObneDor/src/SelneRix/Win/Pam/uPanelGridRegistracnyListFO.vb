@@ -10,7 +10,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 Imports ObneDor.SelneRix.Win.Pam.rlfo2026
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 ''' <summary>
 ''' Grid of registration forms; adds print, PDF and XML actions, clears send dates, and builds
 ''' change records for current employments.

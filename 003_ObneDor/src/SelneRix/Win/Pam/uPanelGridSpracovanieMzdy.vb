@@ -24,7 +24,7 @@ Imports DevExpress.XtraEditors.Controls
 Imports System.Drawing
 Imports File = System.IO.File
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 ''' <summary>
 ''' Grid of employees for month-end payroll. Closing and cancelling act on the focused employee's
 ''' employment relations, and rows are coloured by relation state.

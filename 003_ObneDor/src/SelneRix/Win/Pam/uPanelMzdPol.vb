@@ -5,7 +5,7 @@ Imports ObneDor.SelneRix.Data
 Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraLayout.Utils
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Partial Public Class uPanelMzdPol
     Inherits System.Windows.Forms.UserControl
 

@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class uPanelGridMzdyVypocet
     Inherits ObneDor.Fw.Win.uPanelGrid

@@ -10,7 +10,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
-Namespace SelneRix.Win.Pam
+Namespace EcoSun.Win.Pam
 Public Class uPanelGridMzdyVypocet
 
 
