@@ -11,7 +11,6 @@ Namespace EcoSun.Win.Pam
 Partial Friend Class ImportExcelPAM
     Inherits ImportExcel
 
-    Private IbaAktualizuj As Boolean = False
     Private dc_DefiniciaMzdovaPolozka As XPQuery(Of Data.tDefiniciaMzdovaPolozka) = Nothing
 
     Public Sub New(ByVal lAplikaciaData As Data.AplikaciaDataEcosun)

@@ -4,8 +4,6 @@ Namespace EcoSun.Win.Pam
 Partial Public Class TlacakPrehladyPam
     Inherits TlacakSelneRix
 
-    Friend WithEvents BCalcEditMesiac As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRok As ObneDor.Fw.Win.bCalcEdit
 
     Private Sub OtvorVygenerovanySuborNotepad(ByVal in_CestaSubor As String)
         Dim proc1 As New System.Diagnostics.Process
