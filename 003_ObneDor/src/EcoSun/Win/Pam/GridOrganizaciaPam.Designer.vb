@@ -22,7 +22,7 @@ Partial Class GridOrganizaciaPam
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridOrganizaciaPam))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
-        Me.UPanelGridOrganizacia1 = New ObneDor.EcoSun.Win.Pam.uPanelGridOrganizacia()
+        Me.UPanelGridOrganizacia1 = New ObneDor.EcoSun.Win.uPanelGridOrganizacia()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
