@@ -14,6 +14,8 @@ End Enum
 Public Enum GridStatusBar
     [Default] = Moznosti.Predvolene
     None = Moznosti.Skryt
+    ' g003: as 003's GridCisVykonZamestnanca names the shown bar (Pouzivane.Enums.GridStatusBar has it too)
+    ZobrazAutoProgressBar = Moznosti.Zobrazit
 End Enum
 
 ''' <summary>The same choice as GridPenaznyDennikDoklad's designer names it.</summary>

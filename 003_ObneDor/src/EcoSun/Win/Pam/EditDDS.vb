@@ -27,7 +27,7 @@ Public Class EditDDS
 
         BindXpoLookup(Me.BLookUpEditXnoPostovaAdresa, "CelaAdresa", EditObjectDDS.Adresy, "PostovaAdresa!", {"Ulica", "PSC", "Mesto", "Stat"})
         Me.InitLookUpCol(BLookUpEditXnoPostovaAdresa, NameOf(EditObjectDDS.Adresy))
-        BindXpoLookup(Me.BLookUpEditXnoUcet, NameOf(Data.tBankovyUcet.IBANformat), EditObjectDDS.BankoveUcty, "HlavnyUcet!", {$"{NameOf(Data.tBankovyUcet.IBANformat)}", $"{NameOf(Data.tBankovyUcet.BankUstav)}.{NameOf(Data.tBankUstav.Nazov)}", $"{NameOf(Data.tBankovyUcet.BankUstav)}.{NameOf(Data.tBankUstav.SWIFT)}"})
+        BindXpoLookup(Me.BLookUpEditXnoUcet, NameOf(Data.tBankovyUcet.IBANformat), EditObjectDDS.BankoveUcty, "HlavnyUcet!", {$"{NameOf(Data.tBankovyUcet.IBANformat)}", $"{NameOf(Data.tBankovyUcet.BankUstav)}.{NameOf(Data.tBankovyUstav.Nazov)}", $"{NameOf(Data.tBankovyUcet.BankUstav)}.{NameOf(Data.tBankovyUstav.SWIFT)}"})
         Me.InitLookUpCol(BLookUpEditXnoUcet, NameOf(EditObjectDDS.BankoveUcty))
 
         BindXpoTextEdit(BTextEditVariabilnySymbol, NameOf(Data.tDDS.VariabilnySymbol))

@@ -27,12 +27,12 @@ Public Class EditDanSadzba
     ''' time instead of leaving a dead binding.
     ''' </summary>
     Private Sub InitProperties()
-        Me.BindImageComboBoxEditEnum(BEnumGridLookUpEditTypDane, GetType(ObneDor.EcoSun.Data.EnumTypDane), NameOf(ObneDor.EcoSun.Data.DanSadzba.TypDane), False)
-        Me.BindXpoTextEdit(BCalcEditRok, NameOf(ObneDor.EcoSun.Data.DanSadzba.Rok))
-        Me.BindXpoTextEdit(BCalcEditZakladDaneOd, NameOf(ObneDor.EcoSun.Data.DanSadzba.ZakladDaneOd))
-        Me.BindXpoTextEdit(BCalcEditZakladDaneDo, NameOf(ObneDor.EcoSun.Data.DanSadzba.ZakladDaneDo))
-        Me.BindXpoTextEdit(BCalcEditCiastkaDane, NameOf(ObneDor.EcoSun.Data.DanSadzba.CiastkaDane))
-        Me.BindXpoTextEdit(BCalcEditPercentoDane, NameOf(ObneDor.EcoSun.Data.DanSadzba.PercentoDane))
+        Me.BindImageComboBoxEditEnum(BEnumGridLookUpEditTypDane, GetType(ObneDor.EcoSun.Data.EnumTypDane), NameOf(ObneDor.EcoSun.Data.tPamDanSadzba.TypDane), False)
+        Me.BindXpoTextEdit(BCalcEditRok, NameOf(ObneDor.EcoSun.Data.tPamDanSadzba.Rok))
+        Me.BindXpoTextEdit(BCalcEditZakladDaneOd, NameOf(ObneDor.EcoSun.Data.tPamDanSadzba.ZakladDaneOd))
+        Me.BindXpoTextEdit(BCalcEditZakladDaneDo, NameOf(ObneDor.EcoSun.Data.tPamDanSadzba.ZakladDaneDo))
+        Me.BindXpoTextEdit(BCalcEditCiastkaDane, NameOf(ObneDor.EcoSun.Data.tPamDanSadzba.CiastkaDane))
+        Me.BindXpoTextEdit(BCalcEditPercentoDane, NameOf(ObneDor.EcoSun.Data.tPamDanSadzba.PercentoDane))
 
     End Sub
 

@@ -8,7 +8,6 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
 
 Namespace EcoSun.Win.Pam
-<Microsoft.VisualBasic.CompilerServices.DesignerGenerated>
 Partial Public Class EditRZD2020
     Inherits ObneDor.Fw.Win._frmEditDetail
 

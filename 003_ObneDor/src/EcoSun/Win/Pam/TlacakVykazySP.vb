@@ -105,7 +105,6 @@ Partial Public Class TlacakVykazySP
     ''' <summary>
     ''' Starts as False until assigned.
     ''' </summary>
-    Private NoMainCollection As Boolean
     ''' <summary>
     ''' Starts as False until assigned.
     ''' </summary>
