@@ -72,7 +72,7 @@ Public Class EditHodnotenieZamestnancov
             ' Only a new record gets a fresh identifier, and it is set before the standard factors
             ' are filled in.
             CType(EditObject, tPamHodnotenie).Oid = Guid.NewGuid
-            ObneDor.SelneRix.Data.tPamHodnotenieFaktory.NaplnFaktory(CType(EditUnitOfWork, UnitOfWorkSelneRix), CType(EditObject, tPamHodnotenie))
+            ObneDor.EcoSun.Data.tPamHodnotenieFaktory.NaplnFaktory(CType(EditUnitOfWork, UnitOfWorkSelneRix), CType(EditObject, tPamHodnotenie))
             ' The grid was set up in the constructor, before these factors existed, so it must be
             ' refreshed to show them.
             UPanelGridHodnotenieFaktory1.GridView.RefreshData()

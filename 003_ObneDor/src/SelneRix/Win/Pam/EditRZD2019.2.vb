@@ -78,7 +78,7 @@ Partial Public Class EditRZD2019
     Private Sub VypocitajOdpocetNaManzelku()
 
         Dim RocneZD As tPamRocneZD = CType(EditObject, tPamRocneZD)
-        Dim Vypoc As ObneDor.SelneRix.Data.VypocetRZD
+        Dim Vypoc As ObneDor.EcoSun.Data.VypocetRZD
         Dim Odpocet As Decimal
 
         ' When both inputs are zero, the deduction is zeroed without creating the calculator, so
@@ -89,7 +89,7 @@ Partial Public Class EditRZD2019
             Exit Sub
         End If
 
-        Vypoc = New ObneDor.SelneRix.Data.VypocetRZD
+        Vypoc = New ObneDor.EcoSun.Data.VypocetRZD
         Odpocet = Vypoc.DajOdpocetNaManzelku(RocneZD)
 
         RocneZD.ZnizenieNaManzelku = Odpocet

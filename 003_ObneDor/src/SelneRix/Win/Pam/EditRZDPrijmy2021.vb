@@ -53,7 +53,7 @@ Public Class EditRZDPrijmy2021
         If EditMod = Fw.Win.EditMod.Novy Then
             ' A new record defaults to the year before the application year, for example 2022
             ' gives 2021.
-            CType(EditObject, ObneDor.SelneRix.Data.tPamRocneZDPrijmy).Rok = CInt(EditObject.oAplikaciaData.ROT.AppRok.Rok) - 1
+            CType(EditObject, ObneDor.EcoSun.Data.tPamRocneZDPrijmy).Rok = CInt(EditObject.oAplikaciaData.ROT.AppRok.Rok) - 1
         End If
     End Sub
 

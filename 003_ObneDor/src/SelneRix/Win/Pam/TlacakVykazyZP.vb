@@ -20,7 +20,7 @@ Partial Public Class TlacakVykazyZP
 
     Private Sub VytlacVykazPreZP(ByVal in_ID As String, ByVal in_Odkial As eGroupNastavenieTlace, ByVal in_TlacakIndex As Integer, Optional ByVal in_Criteria As DevExpress.Data.Filtering.CriteriaOperator = Nothing, Optional ByVal in_Poistovna As Data.tZdravPoistovna = Nothing)
         Dim lDen As Integer
-        Dim retypeclass As ObneDor.SelneRix.Data.AplikaciaDataSelnerix
+        Dim retypeclass As ObneDor.EcoSun.Data.AplikaciaDataEcosun
         Dim lDateTime As Date
         Dim lZdravPoistovna As tOrganizacia
 
@@ -282,7 +282,7 @@ Partial Public Class TlacakVykazyZP
             Dim lDen As Integer
             Dim lMesiac As String
             If ComboBoxCharakterDavky.Text <> "-" Then
-                Dim retypeclass As ObneDor.SelneRix.Data.AplikaciaDataSelnerix
+                Dim retypeclass As ObneDor.EcoSun.Data.AplikaciaDataEcosun
                 Dim lDateTime As Date
                 parentTlacakParam.objtParametreReport.Parameter1 = CType(ComboBoxCharakterDavky.EditValue, enumCharakterDavky).ToString.Substring(0, 1)
 

@@ -134,12 +134,12 @@ Public Class VypocetVykazovZP
     Public Sub VypocetVykazuZamestnavatela()
         ' Uses uow and sourceObject as last set by SetSourceObject. Both are Nothing until one of
         ' the overloads has run.
-        Dim csum = New ObneDor.SelneRix.Data.VypocetVykazuZP(uow)
+        Dim csum = New ObneDor.EcoSun.Data.VypocetVykazuZP(uow)
         csum.VypocetVykazZamestnavatel(sourceObject)
 
     End Sub
     Public Sub VypocetVykazuDividendy()
-        Dim csum = New ObneDor.SelneRix.Data.VypocetVykazuZP(uow)
+        Dim csum = New ObneDor.EcoSun.Data.VypocetVykazuZP(uow)
         csum.VypocetVykazDividendy(sourceObject)
     End Sub
 
