@@ -9,15 +9,7 @@ Namespace EcoSun.Win.Pam
 Partial Public Class EditKmen2
     Inherits ObneDor.Fw.Win._frmEditDetail
 
-    Friend WithEvents BDateEditDatumNarodenia As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BLookUpEditXnoMail As ObneDor.Fw.Win.bLookUpEditXno
-    Friend WithEvents UPanelEditLabel1 As ObneDor.Fw.Win.uPanelEditLabel
-    Friend WithEvents BDateEditZdravStavOd As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BDateEditZdravStavOdZP As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents lcStatutar50Od As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents lcStatutar50Do As ObneDor.Fw.Win.bLayoutControlItem
 
-    Private ZdravotnyStavChanged As Boolean
 
     Public Overrides Sub InitPanels()
         MyBase.InitPanels()
