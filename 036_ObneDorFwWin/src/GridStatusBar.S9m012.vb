@@ -16,6 +16,8 @@ Public Enum GridStatusBar
     None = Moznosti.Skryt
     ' g003: as 003's GridCisVykonZamestnanca names the shown bar (Pouzivane.Enums.GridStatusBar has it too)
     ZobrazAutoProgressBar = Moznosti.Zobrazit
+    ' g003: no bar, as 003's GridSpracovanieMzdy names it
+    NoItems = Moznosti.Skryt
 End Enum
 
 ''' <summary>The same choice as GridPenaznyDennikDoklad's designer names it.</summary>
