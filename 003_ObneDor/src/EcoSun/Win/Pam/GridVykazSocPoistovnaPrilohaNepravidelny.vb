@@ -27,7 +27,7 @@ Public Class GridVykazSocPoistovnaPrilohaNepravidelny
         ' Keeps only the current period's irregular-income results whose four contributions sum
         ' above zero; rows with all four at zero are left out. Arguments bind to the ?
         ' placeholders in order.
-        Dim lXPServerColSourceParent As New ObneDor.Fw.Data.XPServerCollectionSourceSun(lUoW, GetType(ObneDor.EcoSun.Data.Pam.tPamMzdyVypocet),
+        Dim lXPServerColSourceParent As New ObneDor.Fw.Data.XPServerCollectionSourceSun(lUoW, GetType(ObneDor.EcoSun.Data.tPamMzdyVypocet),
                            DevExpress.Data.Filtering.CriteriaOperator.Parse("Mesiac=? And Rok=? AND NepravidelnyPrijem = ? AND (NpOdvodZamestnanec+SpOdvodZamestnanec+UpOdvodZamestnavatel+RfsOdvodZamestnavatel) > ?", lUoW.AplikaciaData.ROT.Obdobie, lUoW.AplikaciaData.ROT.AppRok.Rok, True, 0))
 
         Me.UPanelGridVykazSPPriloha.InitAsParent(lXPServerColSourceParent, Nothing, Me.AplikaciaWin, False, False)
