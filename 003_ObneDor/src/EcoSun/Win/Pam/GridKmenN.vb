@@ -103,7 +103,7 @@ Public Class GridKmenN
             lPanelPrilohy.GridView.SortInfo.ClearSorting()
 
             Dim prilohySorting As DevExpress.Xpo.SortingCollection = New DevExpress.Xpo.SortingCollection
-            prilohySorting.Add(New DevExpress.Xpo.SortProperty($"{ NameOf(ObneDor.EcoSun.Data.tFileEcoSun.DatumPridania)}", DevExpress.Xpo.DB.SortingDirection.Descending))
+            prilohySorting.Add(New DevExpress.Xpo.SortProperty($"{ NameOf(ObneDor.Fw.Data.tPrilohaNpBase.DatumPridania)}", DevExpress.Xpo.DB.SortingDirection.Descending))
             ' The cast throws if the attachments panel is bound to anything other than an
             ' XPCollectionSun.
             CType(lPanelPrilohy.DataSource, XPCollectionSun).Sorting = prilohySorting
