@@ -294,7 +294,7 @@ Public Class _frmEditDetail
 
     ''' <summary>Saves the object: True when it was stored.</summary>
     Public Overridable Function Uloz(ByVal TypSave As SavedType) As Boolean
-        ActiveControlValidate()
+        If Not MozeSkoncit() Then Return False
         If BeforeSave(TypSave) = OdpovedPredSaved.VratFalse Then Return False
         Dim zrusit As Boolean = False
         RaiseEvent BeforeEditObjectSave(zrusit)

@@ -17,6 +17,7 @@ End Enum
 Public Enum eDennikModul 'tabuľka CMax.EK_Dennik POLE Modul
     <Description("Nedefinované")> Nedefinované = 0
     <Description("Zložené účtovné zápisy")> ZlozeneZapisy = 1
+    <Description("Pre denník")> PreDennik = 2 ' g012: a batch line marked for the journal (012 uPanelGridDennik)
     <Description("Pokladňa")> Pokladňa = 3
     <Description("Banka")> Banka = 4
     <Description("Pohyby majetku")> PohybyMajetok = 5
@@ -57,6 +58,14 @@ Public Enum eDennikAgenda 'tabuľka CMax.EK_Dennik POLE ID_Agenda
     <Description("Majetok")> Majetok = 12
     ' Names another version of the program uses (014 r5f callers).
     Uctovny = UctovnaDavka
+    ' g012: agendas another version's journal names (012 EditDennik, uPanelGridDennik): generated production and
+    ' asset-disposal postings, and the old journal's inactive lines
+    <Description("Účtovanie výroby (automaticky)")> UctovanieVyrobyAuto = 13
+    <Description("Účtovanie výroby (ručne)")> UctovanieVyrobyRucne = 14
+    <Description("Vyradenie z BVH (automaticky)")> VyradenieZBVHAuto = 15
+    <Description("Vyradenie z BVH (ručne)")> VyradenieZBVHRucne = 16
+    <Description("Starý denník (neaktívne)")> StaraDennikNeaktivne = 17
+    <Description("Všetky agendy okrem PU")> VsetkyAgendyOkremPuP = 99 ' the journal's period dialog: its agenda filter on, none picked
 End Enum
 
 #Region "VTZ"
@@ -307,6 +316,11 @@ Public Enum eDataType
     <Description("System.Decimal")> TDecimal = 2
     <Description("System.Boolean")> TBoolean = 3
     <Description("System.Object")> TObject = 4
+    ' g012: the names 012's overview panels pass to DataTableHelper.AddColumn (same types)
+    <Description("System.String")> [String] = TString
+    <Description("System.Decimal")> [Decimal] = TDecimal
+    <Description("System.Decimal")> Currency = TDecimal
+    <Description("System.Object")> [Object] = TObject
 End Enum
 
 #End Region

@@ -54,4 +54,9 @@ Public Enum eSaldoAgenda
     Dodavatelia = -12
     <Description("Daňové radenie")>
     DanoveRadenie = 13
+    ' g012: agendas 012's journal-vs-saldo check names (uPanelGridDennik)
+    <Description("Havarijné poistenie")>
+    Havarijne_poistenie = 14
+    <Description("eSrObma")>
+    eSrObma = 15
 End Enum

@@ -165,8 +165,8 @@ namespace DevExpress.XtraGrid.Views.Grid
     public partial class ColumnHeaderCustomDrawEventArgs : CustomDrawEventArgs { public GridColumn Column { get; set; } public Utils.Drawing.HeaderObjectInfoArgs Info { get; set; } }
     public delegate void ColumnHeaderCustomDrawEventHandler(object sender, ColumnHeaderCustomDrawEventArgs e);
     public partial class CustomFilterDisplayTextEventArgs : EventArgs { public object Value { get; set; } public Data.Filtering.CriteriaOperator Criteria { get; set; } public bool Handled { get; set; } }
-    public partial class CalcRowHeightEventArgs : EventArgs { public int RowHandle { get; set; } public int RowHeight { get; set; } }
-    public delegate void RowHeightEventHandler(object sender, CalcRowHeightEventArgs e);
+    public partial class RowHeightEventArgs : EventArgs { public int RowHandle { get; set; } public int RowHeight { get; set; } }
+    public delegate void RowHeightEventHandler(object sender, RowHeightEventArgs e);
     public partial class DragObjectDropEventArgs : EventArgs { public object DragObject { get; set; } public object DropInfo { get; set; } }
 
     /// <summary>The table view, drawn by the grid control's DataGridView.</summary>

@@ -149,7 +149,7 @@ namespace DevExpress.XtraEditors.Repository
         public bool NullValuePromptShowForEmptyValue { get; set; }
         public bool ShowNullValuePromptWhenFocused { get; set; }
         public bool HideSelection { get; set; } = true;
-        public bool AllowNullInput { get; set; } = true;
+        public DefaultBoolean AllowNullInput { get; set; } = DefaultBoolean.Default;
         public DefaultBoolean AllowNullInputProperty { get; set; }
         public HorzAlignment TextAlignment { get; set; }
         public bool AutoComplete { get; set; }

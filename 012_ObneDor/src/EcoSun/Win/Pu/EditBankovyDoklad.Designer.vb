@@ -33,7 +33,7 @@ Partial Class EditBankovyDoklad
         Me.btnParovanie = New ObneDor.Fw.Win.bSimpleButton()
         Me.BCalcEditDebet = New ObneDor.Fw.Win.bCalcEdit()
         Me.BCalcEditKredit = New ObneDor.Fw.Win.bCalcEdit()
-        Me.UPanelGridPolozky = New ObneDor.EcoSun.Win.Pu.uPanelGridBankovyDokladPol()
+        Me.UPanelGridPolozky = New uPanelGridBankovyDokladPol()
         Me.BDateEditDatum = New ObneDor.Fw.Win.bDateEdit()
         Me.BLookUpEditXpcBanka = New ObneDor.Fw.Win.bLookUpEditXpc()
         Me.BCalcEditCislo = New ObneDor.Fw.Win.bCalcEdit()

@@ -25,7 +25,7 @@ Namespace EcoSun.Win.Pu
             BarSubItemFnc.Visibility = DevExpress.XtraBars.BarItemVisibility.Always
 
             ' Inicializuj nastavenie a resetovanie saldovacích prvkov
-            SaldoHelper = New Pu.ZapisSaldoHelper(EditObjectPol, AplikaciaWin, BtnZapisatSaldo, BtnZrusitUhradu, Function() NastavPodlaUhrady())
+            SaldoHelper = New ZapisSaldoHelper(EditObjectPol, AplikaciaWin, BtnZapisatSaldo, BtnZrusitUhradu, Function() NastavPodlaUhrady())
 
             ' Priraď funkcie pre zmenu prvkov spojených s vybraným záznamom
             EditObjectDoklad.FuncAktualizujUI = Function() NastavPrvkyPodlaDokladu()
@@ -226,8 +226,8 @@ Namespace EcoSun.Win.Pu
         ''' </summary>
         Public Overrides Sub InitPanels()
             MyBase.InitPanels()
-            UPanelGridPol.InitAsChildEdit(EditObjectDoklad, tDokladBase.Fields.Polozky.PropertyName, Nothing, AplikaciaWin, True, Nothing, True)
-            UPanelGridDPH1.InitAsChildEdit(EditObjectDoklad, tDokladBase.Fields.DphPolozky.PropertyName, Nothing, AplikaciaWin, True, Nothing, True)
+            UPanelGridPol.InitAsChildEdit(EditObjectDoklad, NameOf(tDokladBase.Polozky), Nothing, AplikaciaWin, True, Nothing, True)
+            UPanelGridDPH1.InitAsChildEdit(EditObjectDoklad, NameOf(tDokladBase.DphPolozky), Nothing, AplikaciaWin, True, Nothing, True)
             UPanelGridPol.BarHlavny.Visible = False
             UPanelGridPol.ZakazEdit = True
 
@@ -477,11 +477,11 @@ Namespace EcoSun.Win.Pu
             ' it came from. The record is keyed by editor and removed when the binding completes.
             Dim parseCon As ConvertEventHandler = Sub(o, e)
                                                       Dim cm As Decimal = CType(e.Value, Decimal)
-                                                      ZdrojCiastkyCM(prvok) = field
+                                                      ZdrojCiastkyCM(Tuple.Create(EditObjectPol, field.StartsWith("MaDat"))) = field.EndsWith("CM")
                                                   End Sub
 
             Dim completeCon As BindingCompleteEventHandler = Sub(o, e)
-                                                                 ZdrojCiastkyCM.Remove(prvok)
+                                                                 ZdrojCiastkyCM.Remove(Tuple.Create(EditObjectPol, field.StartsWith("MaDat")))
                                                              End Sub
 
             AddHandler bindMaDat.Parse, parseCon

@@ -9,7 +9,7 @@ Imports System.Security.Cryptography
 
 Namespace EcoSun.Win.Pu
 Partial Public Class ExportToXmlDPH_KV_old
-  Inherits Pu.ExportToXML
+  Inherits ExportToXML
 
 #Region " Private Methods "
 

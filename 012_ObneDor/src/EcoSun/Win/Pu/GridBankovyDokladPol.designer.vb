@@ -23,7 +23,7 @@ Partial Class GridBankovyDokladPol
     Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridBankovyDokladPol))
     Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
     Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
-    Me.UPanelGridBankovyDoklad = New ObneDor.EcoSun.Win.Pu.uPanelGridBankovyDokladPol()
+    Me.UPanelGridBankovyDoklad = New uPanelGridBankovyDokladPol()
     Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
     CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
     Me.BLayoutControl1.SuspendLayout()

@@ -3,7 +3,7 @@ Imports ObneDor.Fw.Win
 Namespace EcoSun.Win.Pu
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class GridKontrolnyVykaz
-    Inherits ObneDor.Fw.Win.bXtraFormEcoSun
+    Inherits bXtraFormEcoSun
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()>

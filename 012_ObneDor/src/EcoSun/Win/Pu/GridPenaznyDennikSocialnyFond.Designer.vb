@@ -1,7 +1,7 @@
 Namespace EcoSun.Win.Pu
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class GridPenaznyDennikSocialnyFond
-    Inherits ObneDor.Fw.Win.bXtraFormEcoSun
+    Inherits bXtraFormEcoSun
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -5,7 +5,7 @@ Imports DevExpress.XtraGrid
 
 Namespace EcoSun.Win.Pu
 Public Class GridPenaznyDennikSocialnyFond
-    Inherits ObneDor.Fw.Win.bXtraFormEcoSun
+    Inherits bXtraFormEcoSun
 
     Private PDCol As XPServerCollectionSourceSun  'Pokladnicny doklad
     Private UPanelGridPokDokPol As uPanelGridPenaznyDennik

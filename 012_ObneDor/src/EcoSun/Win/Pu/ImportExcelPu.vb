@@ -26,7 +26,7 @@ Namespace EcoSun.Win.Pu
             MyBase.New(lAplikaciaData)
         End Sub
 
-        Public Overrides Sub RozhodniImport(ByVal lTypExcelImportu As TypExcelImportu, Optional ByVal sposobImportu As eSposobImportu = Nothing)
+        Public Overrides Sub RozhodniImport(ByVal lTypExcelImportu As TypExcelImportu, ByVal sposobImportu As eSposobImportu)
             nTypExcelImportu = lTypExcelImportu
             Select Case lTypExcelImportu
 

@@ -39,15 +39,15 @@ Public Class TlacakXmlPuVystupy
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call.
-        TypTlacenia = ObneDor.Fw.Win.eTypTlaceniaTlacak.XMLVýstupy
+        TypTlacenia = eTypTlaceniaTlacak.XMLVýstupy
         tempDirectory = AplikaciaData.Cesty.DefaultDir(ObneDor.Fw.Base.Cesty.eTypDefault.tmp, ObneDor.Fw.Base.EnumDefDir.Vytvorit)
         ' Used only until PoShowGroup replaces it.
         Uow = New UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
     End Sub
-    Public Overrides Sub PripravParametreReportu(ByVal odkial As ObneDor.Fw.Win.eGroupNastavenieTlace, ByVal lcotlacim As ObneDor.Fw.Win.eTypTlace)
+    Public Overrides Sub PripravParametreReportu(ByVal odkial As eGroupNastavenieTlace, ByVal lcotlacim As eTypTlace)
         MyBase.PripravParametreReportu(odkial, lcotlacim)
     End Sub
-    Public Overrides Function Tlac(ByVal odkial As ObneDor.Fw.Win.eGroupNastavenieTlace, ByVal cotlacim As ObneDor.Fw.Win.eTypTlace) As Boolean
+    Public Overrides Function Tlac(ByVal odkial As eGroupNastavenieTlace, ByVal cotlacim As eTypTlace) As Boolean
 
         If MyBase.Tlac(odkial, cotlacim) Then
             Select Case oTlacakTree.ParentIndex

@@ -721,7 +721,7 @@ Partial Class EditUctZavRiadok
     Friend WithEvents BTextEditCisloRiadku As Fw.Win.bTextEdit
     Friend WithEvents LayoutControlItem1 As Fw.Win.bLayoutControlItem
     Friend WithEvents LayoutControlItem2 As Fw.Win.bLayoutControlItem
-    Friend WithEvents UPanelGridDetaily As SelneRix.Win.Pu.uPanelGridUctZavDetail
+    Friend WithEvents UPanelGridDetaily As uPanelGridUctZavDetail
     Friend WithEvents BCalcEditBrutto As Fw.Win.bCalcEdit
     Friend WithEvents layBrutto As Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem1 As Fw.Win.bEmptySpaceItem

@@ -7,7 +7,7 @@ Imports FwData = ObneDor.Fw.Data
 Imports FwWin = ObneDor.Fw.Win
 Imports SelneRix = ObneDor.SelneRix
 Imports SelneRixWin = ObneDor.SelneRix.Win
-Imports SelneRixData = ObneDor.SelneRix.Data
+Imports SelneRixData = ObneDor.EcoSun.Data
 
 
 Namespace SelneRix.Win.Pu

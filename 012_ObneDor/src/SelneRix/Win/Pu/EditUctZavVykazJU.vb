@@ -13,7 +13,6 @@ Namespace EcoSun.Win.Pu
         ''' value-changed handlers.
         ''' </summary>
         Public Delegate Sub InvokeDelegate()
-        Private napocet As Boolean
 
 
 

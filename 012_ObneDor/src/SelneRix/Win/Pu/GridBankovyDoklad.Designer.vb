@@ -1,7 +1,7 @@
 Namespace SelneRix.Win.Pu
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class GridBankovyDoklad
-    Inherits ObneDor.SelneRix.Win.bXtraFormSelneRix
+    Inherits bXtraFormSelneRix
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -23,7 +23,7 @@ Partial Class GridBankovyDoklad
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(GridBankovyDoklad))
         Me.BLayoutControl1 = New ObneDor.Fw.Win.bLayoutControl()
         Me.UPanelGridBankovyDoklad = New ObneDor.EcoSun.Win.Pu.uPanelGridBankovyDoklad()
-        Me.UPanelGridBanPol = New ObneDor.SelneRix.Win.Pu.uPanelGridBankovyDokladPol()
+        Me.UPanelGridBanPol = New uPanelGridBankovyDokladPol()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItem3 = New ObneDor.Fw.Win.bLayoutControlItem()
@@ -199,7 +199,7 @@ Partial Class GridBankovyDoklad
     End Sub
     Friend WithEvents BLayoutControl1 As ObneDor.Fw.Win.bLayoutControl
     Friend WithEvents LayoutControlGroup1 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents UPanelGridBanPol As ObneDor.SelneRix.Win.Pu.uPanelGridBankovyDokladPol
+    Friend WithEvents UPanelGridBanPol As uPanelGridBankovyDokladPol
     Friend WithEvents LayoutControlItem2 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents UPanelGridBankovyDoklad As ObneDor.EcoSun.Win.Pu.uPanelGridBankovyDoklad
     Friend WithEvents LayoutControlItem3 As ObneDor.Fw.Win.bLayoutControlItem

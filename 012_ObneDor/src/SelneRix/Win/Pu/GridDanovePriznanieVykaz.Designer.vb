@@ -1,7 +1,7 @@
 Namespace SelneRix.Win.Pu
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class GridDanovePriznanieVykaz
-    Inherits ObneDor.SelneRix.Win.bXtraFormSelneRix
+    Inherits bXtraFormSelneRix
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -1,7 +1,7 @@
 Namespace SelneRix.Win.Pu
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class TlacakPuHlavnaKniha
-    Inherits ObneDor.SelneRix.Win.TlacakSelneRix
+    Inherits TlacakSelneRix
 
 
     'UserControl overrides dispose to clean up the component list.
@@ -24,7 +24,7 @@ Partial Public Class TlacakPuHlavnaKniha
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.UPanelVyberObdobia1 = New ObneDor.SelneRix.Win.uPanelVyberObdobia()
+        Me.UPanelVyberObdobia1 = New uPanelVyberObdobia()
         Me.EmptySpaceItem1 = New ObneDor.Fw.Win.bEmptySpaceItem()
         Me.EmptySpaceItem2 = New ObneDor.Fw.Win.bEmptySpaceItem()
         Me.BEmptySpaceItem1 = New ObneDor.Fw.Win.bEmptySpaceItem()
@@ -304,7 +304,7 @@ Partial Public Class TlacakPuHlavnaKniha
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents UPanelVyberObdobia1 As ObneDor.SelneRix.Win.uPanelVyberObdobia
+    Friend WithEvents UPanelVyberObdobia1 As uPanelVyberObdobia
     Friend WithEvents LayoutControlItem1 As ObneDor.Fw.Win.bLayoutControlItem
     Friend WithEvents EmptySpaceItem1 As ObneDor.Fw.Win.bEmptySpaceItem
     Friend WithEvents EmptySpaceItem2 As ObneDor.Fw.Win.bEmptySpaceItem

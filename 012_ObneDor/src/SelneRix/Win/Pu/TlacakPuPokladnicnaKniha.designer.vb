@@ -1,7 +1,7 @@
 Namespace SelneRix.Win.Pu
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class TlacakPuPokladnicnaKniha
-    Inherits ObneDor.SelneRix.Win.TlacakSelneRix
+    Inherits TlacakSelneRix
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()>
