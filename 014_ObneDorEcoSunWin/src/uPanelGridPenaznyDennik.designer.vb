@@ -338,7 +338,7 @@ Partial Class uPanelGridPenaznyDennik
     Friend WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
     Friend WithEvents RepositoryItemLookUpEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
     Friend WithEvents RepositoryItemTextEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
-    Friend WithEvents BarButtonItemRozdel As DevExpress.XtraBars.BarButtonItem
+    Public WithEvents BarButtonItemRozdel As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItemImportZExcelu As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItemXmlPPS As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarEditItemPV As DevExpress.XtraBars.BarEditItem

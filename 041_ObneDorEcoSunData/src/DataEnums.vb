@@ -321,6 +321,7 @@ Public Enum eDataType
     <Description("System.Decimal")> [Decimal] = TDecimal
     <Description("System.Decimal")> Currency = TDecimal
     <Description("System.Object")> [Object] = TObject
+    <Description("System.Char")> [Char] = 5
 End Enum
 
 #End Region

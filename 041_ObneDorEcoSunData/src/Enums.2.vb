@@ -40,6 +40,18 @@ Public Enum eJUagenda
     <Description("Dane - DPH")> DaneODPH = 6
     <Description("Faktúry prijaté")> FakturyPrijate = 7
     <Description("Peňažný denník")> PenaznyDennik = 8
+    ' g012: other versions' names of the same agendas (012's money journal overviews and agenda form)
+    AgendaPokladna = Pokladna
+    PPD = Pokladna
+    Hotovost = Pokladna
+    AgendaBanka = Banka
+    BPD = Banka
+    ZaznamyAsystent = InyPrijem_InyVydaj
+    IVPP = InyPrijem_InyVydaj
+    OstatnePV = InyPrijem_InyVydaj
+    Priebezna = PriebeznaPolozka
+    FKSP_SF = SocialnyFond
+    PenaznyDennikSociálnyFond = SocialnyFond
 End Enum
 ''' <summary> 2. časť agendy účtovníctva - jednoduché účtovníctvo Pokladne, Banky, Priebežnej položky, Ostatné (vrátane miezd), Sociálny fond - účtovné pohyby </summary>
 Public Enum eJUpohyb

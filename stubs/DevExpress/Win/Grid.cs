@@ -305,6 +305,9 @@ namespace DevExpress.XtraGrid.Columns
         public bool FilterBySortField2 { get; set; }
         public DefaultBoolean FilterBySortField { get; set; }
     }
+}
+namespace DevExpress.XtraGrid
+{
     public partial class GridColumnSummaryItem : GridSummaryItem
     {
         public GridColumnSummaryItem() { }
@@ -312,9 +315,6 @@ namespace DevExpress.XtraGrid.Columns
         public GridColumnSummaryItem(SummaryItemType type, string fieldName, string displayFormat) { SummaryType = type; FieldName = fieldName; DisplayFormat = displayFormat; }
         public GridColumnSummaryItem(SummaryItemType type, string fieldName, string displayFormat, object tag) : this(type, fieldName, displayFormat) { Tag = tag; }
     }
-}
-namespace DevExpress.XtraGrid
-{
     /// <summary>A summary of a column or of a group: its kind, field, format and value.</summary>
     public partial class GridSummaryItem
     {
