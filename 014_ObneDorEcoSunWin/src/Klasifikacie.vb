@@ -59,6 +59,7 @@ Public Enum eTypStav
     ' m012: another version's names of a plain row (012 TlacakObjektPu: reports and group rows alike, as Nic here)
     Normalny = Nic
     Ziadny = Nic
+    _03Vlastne = MaVlastne ' g012: 012 TlacakPuPokladnicnaKniha (a report with own variants)
 End Enum
 
 ''' <summary>

@@ -44,6 +44,12 @@ Public Enum eDennikModul 'tabuľka CMax.EK_Dennik POLE Modul
     <Description("PAM")> PAM = 110
     <Description("Evidencia majetku")> EM = 120
     <Description("Opravné položky")> OP = 130
+    ' g012: 012 ZdrojoveDokladyUD's names of the cash desk and payment modules
+    <Description("Pokladňa")> Pokladna = Pokladňa
+    <Description("Úhrady faktúr vystavených")> FVUhrady = UhrFV
+    <Description("Úhrady faktúr prijatých")> FDUhrady = UhrFD
+    <Description("Úhrady predfaktúr vystavených")> PFVUhrady = UhrPFV
+    <Description("Úhrady predfaktúr prijatých")> PFDUhrady = UhrPFD
 End Enum
 
 ''' <summary>

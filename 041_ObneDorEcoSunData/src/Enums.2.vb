@@ -212,6 +212,7 @@ Public Enum eDphTyp1
     Nulová = 300
     ' Names another version of the program uses (014 r5f callers).
     DphZakladna = Základná_Znížená
+    Zakladna = Základná_Znížená ' g012: 012 EditPokladna, EditAgendaPenaznyDennik
     DphTuz = 400
     Zahranicny = 500
     Tuzemsko = 600
@@ -566,6 +567,8 @@ Public Enum eDphPV
     ' Names another version of the program uses (014 r5f callers).
     Prijem = 201
     Vydaj = 202
+    FakturovanaPrijem = Prijem ' g012: 012 EditPokladna's supply lookups (the JU agenda form names Prijem/Vydaj)
+    FakturovanaVydaj = Vydaj
     Neurcene = 203
     Ziadne = 204
 End Enum
@@ -582,6 +585,20 @@ Public Enum eDphPlatitelDane
     <Description("Zdaniteľná osoba podľa §3 ods.5 zákona uplatňujúca odpočítanie dane")> Zdanitelna_osoba = 3
     <Description("Daňový zástupca pri dovoze tovaru podľa §69a zákona")> Danovy_zastupca = 4
     <Description("Daňový zástupca pri dovoze tovaru podľa §69aa zákona")> Danovy_zastupca69aa = 5
+    ' g012: 012 ExportToXmlDPH_DP's names of the same kinds (the return's header: platitel, registrovana, inaPovinna,
+    ' zdanitelna, zastupca, zastupca ustanoveny)
+    <Description("Platiteľ dane z pridanej hodnoty")> Platitel79sub1 = Platitel_dane
+    <Description("Iná osoba registrovaná pre daň z pridanej hodnoty")> Registrovana78 = Ina_osoba
+    <Description("Osoba povinná podať daňové priznanie podľa §78 ods.3,4 a 9 zákona")> InaPovinna78 = Osoba_povinna
+    <Description("Zdaniteľná osoba podľa §3 ods.5 zákona uplatňujúca odpočítanie dane")> Zdanitelna = Zdanitelna_osoba
+    <Description("Daňový zástupca pri dovoze tovaru podľa §69a zákona")> ZastupcaNeeZdanitelna = Danovy_zastupca
+    <Description("Daňový zástupca pri dovoze tovaru podľa §69aa zákona")> ZastupcaUstanoveny = Danovy_zastupca69aa
+    ' g012: 012 EditDphVykaz's radio items (another version's choices, by position 0..4 of the same field)
+    <Description("Platiteľ dane z pridanej hodnoty")> obePrehlady = Platitel_dane
+    <Description("Iná osoba registrovaná pre daň z pridanej hodnoty")> vytvoritDP = Ina_osoba
+    <Description("Osoba povinná podať daňové priznanie podľa §78 ods.3,4 a 9 zákona")> vytvoritKV = Osoba_povinna
+    <Description("Zdaniteľná osoba podľa §3 ods.5 zákona uplatňujúca odpočítanie dane")> vytvoritKVS = Zdanitelna_osoba
+    <Description("Daňový zástupca pri dovoze tovaru podľa §69a zákona")> vyhlasenie = Danovy_zastupca
 End Enum
 
 Public Enum eDphRok
@@ -603,6 +620,9 @@ Public Enum eDphVykazStav
     Riadne = 0
     Opravné = 1
     Dodatočné = 2
+    ' g012: 012 EditDphVykaz's radio items by position (the third, Dodatočné, is named alike)
+    Nacitany = Riadne
+    Ulozeny = Opravné
 End Enum
 
 Public Enum eDphVypocetOP

@@ -227,6 +227,10 @@ Public Enum eTypyDphVykaz
     DPHVyk2012 = 1
     DPHVyk2021 = 2
     DPHVyk2025 = 3      ' s Ov8
+    ' g012: 012 ExportToXmlDPH_DP's names of the return's layouts (by the year their form starts)
+    RDP_2014 = DPHVyk2012
+    RDP_2022 = DPHVyk2021
+    RDP_2025 = DPHVyk2025
 End Enum
 
 
@@ -252,6 +256,10 @@ Public Enum eSuhrnnyVykazStav
     Riadne = 0
     Opravné = 1
     Dodatočné = 2
+    ' g012: 012 EditSuhrnnyVykaz's names (a new statement is the regular one; the one "on input" the remaining state)
+    NovyVykaz = Riadne
+    DodatocnyVykaz = Dodatočné
+    VykazNaVstupe = Opravné
 End Enum
 
 ''' <summary>

@@ -11,6 +11,10 @@ Public Enum eOssVykazStav
     Riadne
     Opravné
     Dodatočné
+    ' g012: 012 EditOssVykaz's radio items (another version's payment states, by position 0..2 of the same field)
+    Nezaplateny = Riadne
+    ZaplatenyCiastocne = Opravné
+    Zaplateny = Dodatočné
 End Enum
 
 ''' <summary>
