@@ -36,6 +36,8 @@ Public Enum eJuUplatnenieDPH
     ' r5e: EditPenaznyDennikBase/EditSaldoUhrada
     <Description("DPH neplatca")> DPHneplatca = 3
     <Description("Uplatniť v budúcom období")> UDPH_Buduce_Obdobie = 4
+    ' g012: 012 ImportVypisovJu's lines of an imported statement, not yet decided
+    <Description("Neurčené")> NEurceny = 5
 End Enum
 
 Public Enum eJuPoradieRozuctovaniaUhrad

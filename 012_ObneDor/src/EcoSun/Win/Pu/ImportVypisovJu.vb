@@ -52,7 +52,7 @@ Namespace EcoSun.Win.Pu
 			showAfterCreate = lShowAfterCreate
 
 			'zmena resultFileName
-			tempUserDirectory = uow.AplikaciaData.Cesty.UsersDir("ImportVypisov", False, CType(uow.AplikaciaData, AplikaciaBase).AktualnyUzivatel.LoginMeno, "", False)
+			tempUserDirectory = uow.AplikaciaData.Cesty.UsersDir("ImportVypisov", False, CType(uow.AplikaciaData, AplikaciaData).AktualnyUzivatel.LoginMeno, "", False)
 			If Subory.AdresarKontrolaVytvor(tempUserDirectory, True) = False Then
 				Nepokracuj = True
 				Exit Sub
