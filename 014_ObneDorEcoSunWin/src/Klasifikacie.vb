@@ -66,6 +66,7 @@ Public Enum eTypStav
     Vlastne = jeVlastny
     ma = MaVlastne
     eStandardny = Nic
+    _03Vlastne = MaVlastne ' g012: 012 TlacakPuPokladnicnaKniha (a report with own variants)
 End Enum
 
 ''' <summary>
