@@ -53,7 +53,6 @@ Public Class _frmEditDetail
             EditObject = value
         End Set
     End Property
-    Private _uow As UnitOfWorkSun
     Private _editMod As EditMod = EditMod.Oprava
     Private _readOnly As Boolean
 
@@ -211,13 +210,14 @@ Public Class _frmEditDetail
         End Set
     End Property
 
-    ''' <summary>The unit of work the object is edited in.</summary>
-    Public Property EditUnitOfWork As UnitOfWorkSun
+    ''' <summary>The unit of work the object is edited in (the forms handle its events, e.g. BeforeCommitTransaction).</summary>
+    Public WithEvents EditUnitOfWork As UnitOfWorkSun
+    Private Property _uow As UnitOfWorkSun
         Get
-            Return _uow
+            Return EditUnitOfWork
         End Get
         Set(value As UnitOfWorkSun)
-            _uow = value
+            EditUnitOfWork = value
         End Set
     End Property
 
@@ -303,6 +303,7 @@ Public Class _frmEditDetail
         RaiseEvent BeforeEditObjectSaveCancelable(Me, zrusitSave)
         If zrusitSave.Cancel Then Return False
         RaiseEvent BeforeValidate()
+        If Not VyvolajBeforeValidateSaveCancelable() Then Return False
         If Not ValidaciaDat() Then Return False
         _objekt?.Save()
         ' A new record of an edited object's child grid (ChildEdit) joins that object's collection; the owner's form stores it.

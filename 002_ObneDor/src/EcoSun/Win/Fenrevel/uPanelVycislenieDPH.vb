@@ -91,7 +91,7 @@ Public Class uPanelVycislenieDPH
 		If lDoklad.CmZlavySpolu <> 0D Or lDoklad.ZlavySpolu <> 0D Then
 			LayoutControlItemSpoluZlavy.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 			SimpleLabelItemSpoluZlavy.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-			If lDoklad.DphVypocet = eDphVypocet.Bez_DPH Then
+			If lDoklad.DphVypocet = eDphVypocet.Zdola Then
 				SimpleLabelItemSpoluZlavy.Text = "Spolu zľavy bez DPH"
 			Else
 				SimpleLabelItemSpoluZlavy.Text = "Spolu zľavy s DPH"
@@ -110,7 +110,7 @@ Public Class uPanelVycislenieDPH
 		End If
 
 		' Bold marks the total the document is calculated from.
-		If lDoklad.DphVypocet = eDphVypocet.Bez_DPH Then
+		If lDoklad.DphVypocet = eDphVypocet.Zdola Then
 			BCalcEditZaklad.Properties.Appearance.FontStyleDelta = FontStyle.Bold
 			BCalcEditCelkom.Properties.Appearance.FontStyleDelta = FontStyle.Regular
 		Else

@@ -56,11 +56,11 @@ Public Class uPanelZlavy
 
         ' No Case Else, so an unlisted mode keeps the header text from the previous record.
         Select Case lDoklad.DphVypocet
-            Case eDphVypocet.BezDPH
+            Case eDphVypocet.Zdola
                 SimpleLabelItemHotnota.Text = "Bez DPH"
-            Case eDphVypocet.SDPH
+            Case eDphVypocet.Zhora
                 SimpleLabelItemHotnota.Text = "S DPH"
-            Case eDphVypocet.Hodnota
+            Case eDphVypocet.Nepočítať
                 SimpleLabelItemHotnota.Text = "Hodnota"
         End Select
 
@@ -139,11 +139,11 @@ Public Class uPanelZlavy
         ' The header follows the document's tax mode even when an item is shown; lDoklad must not
         ' be Nothing.
         Select Case lDoklad.DphVypocet
-            Case eDphVypocet.BezDPH
+            Case eDphVypocet.Zdola
                 SimpleLabelItemHotnota.Text = "Bez DPH"
-            Case eDphVypocet.SDPH
+            Case eDphVypocet.Zhora
                 SimpleLabelItemHotnota.Text = "S DPH"
-            Case eDphVypocet.Hodnota
+            Case eDphVypocet.Nepočítať
                 SimpleLabelItemHotnota.Text = "Hodnota"
         End Select
         ' Runs after binding so the read-only two-decimal mask is applied to the newly bound

@@ -57,11 +57,11 @@ Public Class uPanelZlavyCelkomP
         With lDoklad
             ' Any other calculation mode leaves the caption from the previous document.
             Select Case .DphVypocet
-                Case eDphVypocet.bezDPH
+                Case eDphVypocet.Zdola
                     SimpleLabelItemHotnota.Text = "Bez DPH"
-                Case eDphVypocet.sDPH
+                Case eDphVypocet.Zhora
                     SimpleLabelItemHotnota.Text = "S DPH"
-                Case eDphVypocet.Hodnota
+                Case eDphVypocet.Nepočítať
                     SimpleLabelItemHotnota.Text = "Hodnota"
             End Select
         End With
