@@ -13,6 +13,8 @@ Namespace EcoSun.Win.Fenrevel
         Inherits ObneDor.Fw.Win.uPanelGrid
 
         Public CriteriaViditelnost As CriteriaOperator = Nothing
+        ''' <summary>The warehouse choice the designer hands over (as uPanelGridPI's PomObjPreGridPrijemInterny).</summary>
+        Public WithEvents PomObjPreGridVydajInterny As New VyberSkladuHelper
 
         Public ReadOnly Property EditDoklad As tDokladFS
             Get
