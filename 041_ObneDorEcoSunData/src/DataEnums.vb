@@ -307,6 +307,21 @@ Public Enum eDataType
     <Description("System.Decimal")> TDecimal = 2
     <Description("System.Boolean")> TBoolean = 3
     <Description("System.Object")> TObject = 4
+    ' s11g002c: the column-type names the DataTableHelper callers of 002/012 use (own values, so GridReadOnlyData's
+    ' Select Case keeps them apart; the description gives the column's CLR type).
+    <Description("System.String")> [String] = 10
+    <Description("System.Object")> [Object] = 11
+    <Description("System.Int32")> Number = 12
+    <Description("System.Decimal")> [Decimal] = 13
+    <Description("System.Decimal")> Decimal4 = 14
+    <Description("System.Decimal")> Money = 15
+    <Description("System.Decimal")> AMOUNT = 16
+    <Description("System.Decimal")> Currency = 17
+    <Description("System.Decimal")> DT_DECIMAL = 18
+    <Description("System.Int32")> DT_INT32 = 19
+    <Description("System.Double")> [Double] = 20
+    <Description("System.Decimal")> Numeric = 21
+    <Description("System.String")> [Char] = 22
 End Enum
 
 #End Region
