@@ -275,7 +275,7 @@ Partial Public Class MostikWinFenrevelDll
 		End If
 
 		' A machine side is required unless box calculation is switched on.
-		If lPracovisko.Strana = tBjPracovisko.eStrana.Undefined AndAlso Not TorteVanVypocet.Zapnuty(pADE) Then
+		If lPracovisko.Strana = tBjPracovisko.eStrana.Nedefinovana AndAlso Not TorteVanVypocet.Zapnuty(pADE) Then
 			LogPrikazovehoRiadka.Chyba("Pracovisko BangJoo nemá zadanú stranu stroja.")
 			Info.Zakaz("Pracovisko nemá zadanú stranu stroja!")
 			Return Guid.Empty

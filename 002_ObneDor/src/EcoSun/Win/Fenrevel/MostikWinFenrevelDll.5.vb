@@ -347,7 +347,7 @@ Namespace EcoSun.Win.Fenrevel
                         Case ObneDor.EcoSun.Data.eSaldoAgenda.PUFV, ObneDor.EcoSun.Data.eSaldoAgenda.PUFV_nevyr
                             lEditDetailParametre.EditObjectType = GetType(ObneDor.EcoSun.Data.tDokladVE)
                             typFormEdit = GetType(EditVE)
-                        Case ObneDor.EcoSun.Data.eSaldoAgenda.OVPFD
+                        Case ObneDor.EcoSun.Data.eSaldoAgenda.PredfaktúryPrijaté
                             lEditDetailParametre.EditObjectType = GetType(ObneDor.EcoSun.Data.tDokladOVPFD)
                             typFormEdit = GetType(EditOVPFD)
                         Case ObneDor.EcoSun.Data.eSaldoAgenda.UHRP

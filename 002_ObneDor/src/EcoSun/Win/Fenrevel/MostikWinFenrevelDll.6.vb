@@ -365,7 +365,7 @@ Namespace EcoSun.Win.Fenrevel
                     ' An issued advance needs an Odpocet balance sourced from tDokladODPFV. TypeOf
                     ' ... IsNot is also True when Zdroj is Nothing, so a payment with no source is
                     ' rejected.
-                    If uhrada.Saldo.Typ <> Data.eTypNorritec.Odpocet OrElse TypeOf uhrada.Saldo.Zdroj IsNot tDokladODPFV Then
+                    If uhrada.Saldo.Typ <> Data.eTypNorritec.PredfaktúryPohľadávky OrElse TypeOf uhrada.Saldo.Zdroj IsNot tDokladODPFV Then
                         Info.Zakaz("Úhrada nie je určená pre preddavkovú faktúru vystavenú.")
                         Return False
                     End If
@@ -377,7 +377,7 @@ Namespace EcoSun.Win.Fenrevel
                 Case eTpoh.PDFD
                     ' A received advance needs a Prijem balance sourced from tDokladOVPFD. A Zdroj
                     ' of Nothing is rejected here too.
-                    If uhrada.Saldo.Typ <> Data.eTypNorritec.Prijem OrElse TypeOf uhrada.Saldo.Zdroj IsNot tDokladOVPFD Then
+                    If uhrada.Saldo.Typ <> Data.eTypNorritec.PredfaktúryZáväzky OrElse TypeOf uhrada.Saldo.Zdroj IsNot tDokladOVPFD Then
                         Info.Zakaz("Úhrada nie je určená pre preddavkovú faktúru došlú.")
                         Return False
                     End If
