@@ -2,6 +2,6 @@
 ''' The framework's rich text editor control (RichEditor, RichEditorN, uPanelRichEdit, mail templates).
 ''' </summary>
 <Global.System.ComponentModel.ToolboxItem(True)>
-Public Class bRichEditControl
+Partial Public Class bRichEditControl
     Inherits DevExpress.XtraRichEdit.RichEditControl
 End Class

@@ -27,12 +27,12 @@ namespace DevExpress.XtraRichEdit
         public string CurrentFileName { get; set; } = "";
         public DocumentFormat CurrentFormat { get; set; } = DocumentFormat.Undefined;
     }
-    public partial class MailMergeOptions
+    public partial class RichEditMailMergeOptions
     {
         readonly RichEditControl owner;
         object dataSource; bool viewMerged;
-        public MailMergeOptions() { }
-        internal MailMergeOptions(RichEditControl owner) { this.owner = owner; }
+        public RichEditMailMergeOptions() { }
+        internal RichEditMailMergeOptions(RichEditControl owner) { this.owner = owner; }
         public object DataSource { get => dataSource; set { dataSource = value; owner?.RefreshMergedView(); } }
         public string DataMember { get; set; }
         public int ActiveRecord { get; set; }
@@ -42,7 +42,7 @@ namespace DevExpress.XtraRichEdit
     public partial class RichEditControlOptionsBase
     {
         public DocumentSaveOptions DocumentSaveOptions { get; } = new DocumentSaveOptions();
-        public MailMergeOptions MailMerge { get; internal set; } = new MailMergeOptions();
+        public RichEditMailMergeOptions MailMerge { get; internal set; } = new RichEditMailMergeOptions();
         public FieldOptions Fields { get; } = new FieldOptions();
         public RulerOptions HorizontalRuler { get; } = new RulerOptions();
         public RulerOptions VerticalRuler { get; } = new RulerOptions();
@@ -85,7 +85,7 @@ namespace DevExpress.XtraRichEdit
         public RichEditControl()
         {
             Options = new RichEditControlOptions();
-            Options.MailMerge = new MailMergeOptions(this);
+            Options.MailMerge = new RichEditMailMergeOptions(this);
             services[typeof(IRichEditCommandFactoryService)] = new Commands.RichEditCommandFactoryService(this);
             DetectUrls = false;
             HideSelection = false;

@@ -39,7 +39,7 @@ Namespace EcoSun.Win.Vtz
                     PripravReviznuSpravu.AppendListParagraphKapitola(lKapitoly, "Merania na zariadení : " & lAktualneZariadenie.Nazov, 1)
                 End If
 
-                lSort = New DevExpress.Xpo.SortProperty("PoradieRiadku")
+                lSort = New DevExpress.Xpo.SortProperty("PoradieRiadku", DevExpress.Xpo.DB.SortingDirection.Ascending)
                 lSort.Direction = DevExpress.Xpo.DB.SortingDirection.Ascending
 
                 ' Sorting is set on the collection itself, so later enumerations of Veliciny keep

@@ -85,7 +85,7 @@ Namespace EcoSun.Win.Vtz
                 lKapitoly = PripravReviznuSpravu.AppendNewLine(lKapitoly)
 
 
-                lSort = New DevExpress.Xpo.SortProperty("TerminOdstranenia")
+                lSort = New DevExpress.Xpo.SortProperty("TerminOdstranenia", DevExpress.Xpo.DB.SortingDirection.Ascending)
                 lSort.Direction = DevExpress.Xpo.DB.SortingDirection.Ascending
 
                 ' The order by TerminOdstranenia stays on the Nedostatky collection after this

@@ -106,14 +106,14 @@ Namespace EcoSun.Win.Vtz
                         ' for Nevyhodnotena_PO and the negative result otherwise, and "–––" when
                         ' that value is Prázdne or the check has no kind.
                         If Not lKontrola.DruhKontroly Is Nothing Then
-                            If lKontrola.Vysledok = EnumKontrolaVysledok.Nevyhodnotena_PO Then
-                                If lKontrola.DruhKontroly.PozitivnyVysledok = EnumKontrolaPozitivna.Prázdne Then
+                            If lKontrola.Vysledok = 0 Then
+                                If lKontrola.DruhKontroly.PozitivnyVysledok = EnumKontrolaPozitivna.Neuplatňuje_sa Then
                                     lVysledok = "–––"
                                 Else
                                     lVysledok = lKontrola.DruhKontroly.PozitivnyVysledok.ToString
                                 End If
                             Else
-                                If lKontrola.DruhKontroly.NegativnyVysledok = EnumKontrolaNegativna.Prázdne Then
+                                If lKontrola.DruhKontroly.NegativnyVysledok = EnumKontrolaNegativna.Neuplatňuje_sa Then
                                     lVysledok = "–––"
                                 Else
                                     lVysledok = lKontrola.DruhKontroly.NegativnyVysledok.ToString

@@ -169,7 +169,7 @@ Public Class PripravMasterDetailSablonu
     Private Sub sourceDocument_CalculateDocumentVariable(ByVal sender As Object, ByVal e As CalculateDocumentVariableEventArgs) Handles sourceDocument.CalculateDocumentVariable
         Dim helperDocument As RichEditDocumentServer = New RichEditDocumentServer()
         Dim lAktualneZariadenieOid As String = String.Empty
-        Dim option1 As API.Native.MailMergeOptions
+        Dim option1 As DevExpress.XtraRichEdit.API.Native.MailMergeOptions
         If e.VariableName = "Prehliadky" Then
 
             helperDocument.LoadDocument(templatePathDetail, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
@@ -208,7 +208,7 @@ Public Class PripravMasterDetailSablonu
         ' This local shadows the class field, so each technical parameter table is merged into a
         ' fresh document and does not accumulate.
         Dim targetDetailDocument As RichEditDocumentServer = New RichEditDocumentServer()
-        Dim option1 As API.Native.MailMergeOptions
+        Dim option1 As DevExpress.XtraRichEdit.API.Native.MailMergeOptions
 
         If e.VariableName = "TechnickeParametre" Then
 

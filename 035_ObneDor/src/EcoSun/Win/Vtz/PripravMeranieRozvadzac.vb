@@ -115,7 +115,7 @@ Public Class PripravMeranieRozvadzac
 
                 ' RCD and RCBO holder items get an additional row with the tripping current and
                 ' time.
-                If lVtzPolozkaRozvadzaca.DruhPolozkyRozvadzaca = EnumDruhPolozkyRozvadzaca.IstenieVypinaciPrvokRCD Or lVtzPolozkaRozvadzaca.DruhPolozkyRozvadzaca = EnumDruhPolozkyRozvadzaca.DrzakRCBO_ModulovyPristroj Then
+                If lVtzPolozkaRozvadzaca.DruhPolozkyRozvadzaca = EnumDruhPolozkyRozvadzaca.Prúdový_chránič Or lVtzPolozkaRozvadzaca.DruhPolozkyRozvadzaca = EnumDruhPolozkyRozvadzaca.Prúdový_chránič_s_ističom Then
 
                     ' Of the two rows, the first takes the tripping line and the second is the row
                     ' for the next measurement, which keeps the loop invariant.

@@ -132,7 +132,7 @@ Public Class PripravReviznuSpravuVytah
         If CType(lAplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.RevSpravy2020 = True Then
             ' In this mode one template covers every part; its whole output is stored as Uvod, and
             ' RozsahSkusky, Nedostatky and Zaver are left unset.
-            lNazovSablony = PripravSablonu.VratNazovSablonyPodlaNastavenia(lAplikaciaData, lAktualneZariadenie, lAktualnaPrehliadka, jeHromadnaRS, enumCastReviznejSpravy.vsetky)
+            lNazovSablony = PripravSablonu.VratNazovSablonyPodlaNastavenia(lAplikaciaData, lAktualneZariadenie, lAktualnaPrehliadka, jeHromadnaRS, enumCastReviznejSpravy.Nova_sablona)
             Dim htmlDocument As String = PripravSablonu.GenerujSablonu(lAplikaciaData, lAktualnaPrehliadkaInList, lNazovSablony)
 
             loznObsahUvod.AppendRtfText(htmlDocument)

@@ -602,7 +602,7 @@ Namespace EcoSun.Win.Vtz
             Dim holdNazovDruhZariadenia As String = String.Empty
 
 
-            If typsablony = enumCastReviznejSpravy.Vysledky Then
+            If typsablony = enumCastReviznejSpravy.Hlavna_cast Then
 
                 templatePath = VratNazovSablony(lAplikaciaData, lAktualnaPrehliadka)
 
@@ -671,7 +671,7 @@ Namespace EcoSun.Win.Vtz
 
             End If
 
-            If typsablony = enumCastReviznejSpravy.TechParametre Then
+            If typsablony = enumCastReviznejSpravy.Parametre Then
 
                 ' Parametre elektrických zariadení, tlakových zariadení, rozvodu plynu, zdvihacích zariadení
                 If lAktualnaPrehliadka.DruhVtz = EnumDruhVTZ.Elektrické Then
