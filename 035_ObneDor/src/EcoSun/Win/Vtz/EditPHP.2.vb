@@ -19,11 +19,11 @@ Partial Public Class EditPHP
         BindXpoTextEdit(BDateEditDatumZaradenia, tVtzZariadeniePHP.Fields.DatumZaradenia.PropertyName)
         BindXpoTextEdit(BDateEditDatumVyroby, tVtzZariadeniePHP.Fields.DatumVyroby.PropertyName)
         BindXpoRtfPanel(RtFpanel1, tVtzZariadeniePHP.Fields.Poznamka.PropertyName)
-        BindXpoGridLookup(BGridLookUpEditXnoOrganizacia, tOrganizacia.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOrganizacia)), tVtzZariadeniePHP.Fields.Organizacia.PropertyName & "!", {tOrganizacia.Fields.Nazov.PropertyName, tOrganizacia.Fields.PostovaAdresa.PropertyName}, TextEditNullText.MaNullText)
+        BindXpoGridLookup(BGridLookUpEditXnoOrganizacia, tOrganizacia.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOrganizacia)), tVtzZariadeniePHP.Fields.Organizacia.PropertyName & "!", {tOrganizacia.Fields.Nazov.PropertyName, tOrganizacia.Fields.PostovaAdresa.PropertyName}, 0, String.Empty)
         ' The site lookup is still bound when the setting hides it, so a stored site keeps its
         ' value.
         BGridLookUpEditXnoPrevadzka.jeViditelny = AplikaciaData.DajViditelnost("CrmModulyPrevadzky")
-        BindXpoGridLookup(BGridLookUpEditXnoPrevadzka, tPrevadzka.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tPrevadzka)), tVtzZariadeniePHP.Fields.Prevadzka.PropertyName & "!", {tPrevadzka.Fields.Nazov.PropertyName}, TextEditNullText.MaNullText)
+        BindXpoGridLookup(BGridLookUpEditXnoPrevadzka, tPrevadzka.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tPrevadzka)), tVtzZariadeniePHP.Fields.Prevadzka.PropertyName & "!", {tPrevadzka.Fields.Nazov.PropertyName}, 0, String.Empty)
         ' The property name is written as a literal here, so renaming UmiestnenieObjekt on the
         ' entity needs this string changed by hand.
         BindXpoLookup(BLookUpEditXnoUmiestnenie, tUmiestnenie.Fields.Popis.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tUmiestnenie)), "UmiestnenieObjekt" & "!", {tUmiestnenie.Fields.Popis.PropertyName})
@@ -76,7 +76,7 @@ Partial Public Class EditPHP
     Private Sub NovyZaznam()
         ' Defaults are applied only to a new record. Editing or reading an existing record never
         ' overwrites its group, organisation, location or definitions.
-        If EditMod = eEditMod.uemNovyZaznam Then
+        If EditMod = EditMod.Novy Then
             ' FindObject takes a single matching group. If several groups exist for PHP, only one
             ' is preselected. If none exist, the group stays empty.
             Dim oSkupinaVtz As tSkupinaVtz = EditUnitOfWork.FindObject(Of tSkupinaVtz)(DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", EnumDruhVTZ.PHP))
@@ -182,7 +182,7 @@ Partial Public Class EditPHP
         ' While the record is only being read, the caption is always the neutral one. Otherwise a
         ' device that is not fit for use gets a red caption and an icon, and the text also names a
         ' missed inspection when one is due.
-        If Not EditMod = eEditMod.uemNacitanie Then
+        If Not EditMod = EditMod.Prezeranie Then
             If DirectCast(EditObject, tVtzZariadeniePHP).PrevadzkySchopne Then
                 Me.GroupPodrobnosti.Text = "Podrobnosti"
                 Me.GroupPodrobnosti.AppearanceGroup.ForeColor = Color.Black
