@@ -72,6 +72,12 @@ namespace AspNetHostStandIn
         }
 
         public override string GetHttpVerbName() { return context.Request.HttpMethod; }
+        // The whole path is the file's (SimpleWorkerRequest would take a page in a subfolder, /Forms/Login.aspx, for
+        // the folder /Forms with the path info /Login.aspx).
+        public override string GetUriPath() { return context.Request.Url.AbsolutePath; }
+        public override string GetFilePath() { return context.Request.Url.AbsolutePath; }
+        public override string GetPathInfo() { return ""; }
+        public override string GetFilePathTranslated() { return Path.Combine(HttpRuntime.AppDomainAppPath, context.Request.Url.AbsolutePath.TrimStart('/').Replace('/', Path.DirectorySeparatorChar)); }
         public override string GetRawUrl() { return context.Request.RawUrl; }
         public override string GetRemoteAddress() { return context.Request.RemoteEndPoint.Address.ToString(); }
         public override int GetRemotePort() { return context.Request.RemoteEndPoint.Port; }

@@ -104,6 +104,13 @@ namespace DevExpress.Web.ASPxNavBar
     public class ASPxNavBar : DevExpress.Web.ASPxMenu.ASPxMenu
     {
         public ASPxNavBar() { Orientation = Orientation.Vertical; }
+        // The markup's groups (<Groups><dx:NavBarGroup><Items><dx:NavBarItem …/>); their items join Items at Init.
+        public NavBarGroupCollection Groups { get; } = new NavBarGroupCollection();
+        protected override void OnInit(EventArgs e)
+        {
+            foreach (var g in Groups) Items.AddRange(g.Items);
+            base.OnInit(e);
+        }
     }
 }
 namespace DevExpress.Web.ASPxRoundPanel

@@ -1,0 +1,1 @@
+<%@ Application Inherits="SelneRix.Web.Global_asax" %>
