@@ -331,7 +331,7 @@ namespace DevExpress.Xpo
         {
             var props = new CriteriaOperatorCollection(Properties.Select(p => p.Property));
             var groups = new CriteriaOperatorCollection(Properties.Where(p => p.Group).Select(p => p.Property));
-            var sorting = new SortingCollection(Sorting.ToArray());
+            var sorting = new SortingCollection((Sorting ?? new SortingCollection()).ToArray());
             foreach (var p in Properties.Where(p => p.Sorting != Xpo.SortDirection.None)) sorting.Add(new SortProperty(p.Property, p.Sorting == Xpo.SortDirection.Descending ? SortingDirection.Descending : SortingDirection.Ascending));
             var rows = Session.SelectData(classInfo, props, criteria, groups.Count > 0 ? groups : null, GroupCriteria, SelectDeleted, SkipReturnedRecords, TopReturnedRecords, sorting);
             records = rows.Select(r => new ViewRecord(this, r)).ToList();
