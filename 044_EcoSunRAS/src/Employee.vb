@@ -45,7 +45,7 @@ Public Class EmployeeHelper
     Public Function GetEmployees(ByVal lOid As Guid) As List(Of Employee)
         Dim emps As New List(Of Employee)
         Using uow As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(AplikaciaData)
-            Dim q = If(lOid.IsEmpty, New XPQuery(Of tPamKmen)(uow), New XPQuery(Of tPamKmen)(uow))
+            Dim q = If(lOid.IsEmpty, New XPQuery(Of tPamKmen)(uow), New XPQuery(Of tPamKmen)(uow).Where(Function(e) e.Oid = lOid))
             Dim xpemps = From empl In q Select empl
 
             ' ToList loads all employees before the loop, which then runs one extra query per

@@ -95,4 +95,24 @@ Public Class NetBizRASTesty
         Assert.Equal("EcoSunRAS: " & SluzbaNetBizRAS.DataId & " OK", JToken.Parse(odpoved.Telo).ToString())
         Assert.Equal(HttpStatusCode.InternalServerError, S.Ziskaj("test", S.UrlEcoSunRAS.Replace(SluzbaNetBizRAS.DataId, "neznamy")).Stav)
     End Sub
+
+    <Fact>
+    Public Sub EcoSunRAS_ZamestnanciSPoslednymPracovnymPomerom()
+        Dim id As Guid
+        Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
+            Dim kmen As New tPamKmen(uow) With {.Meno = "Ján", .Priezvisko = "Kováč"}
+            Dim prvy As New tPamPracovnyPomer(uow) With {.Zamestnanec = kmen, .Zaciatok = New Date(2020, 1, 1), .Koniec = New Date(2022, 6, 30)}
+            Dim druhy As New tPamPracovnyPomer(uow) With {.Zamestnanec = kmen, .Zaciatok = New Date(2024, 3, 1)}
+            uow.CommitChanges()
+            id = kmen.Oid
+        End Using
+        Dim odpoved = S.Ziskaj("employees/" & id.ToString(), S.UrlEcoSunRAS)
+        Assert.True(HttpStatusCode.OK = odpoved.Stav, odpoved.Telo)
+        Dim zamestnanec = JObject.Parse(odpoved.Telo)
+        Assert.Equal("Kováč", zamestnanec("Surname").ToString())
+        Assert.Equal(New Date(2024, 3, 1), zamestnanec("StartDate").Value(Of Date)())
+        Assert.Equal(New Date(9999, 9, 9), zamestnanec("EndDate").Value(Of Date)())
+        Assert.True(zamestnanec("EmploymentStatusActive").Value(Of Boolean)())
+        Assert.Equal(HttpStatusCode.NotFound, S.Ziskaj("employees/" & Guid.NewGuid().ToString(), S.UrlEcoSunRAS).Stav)
+    End Sub
 End Class

@@ -30,7 +30,7 @@ Public Class ServerDatabazy
             Proces = Spusti(PgPrikaz("postgres"), $"-D ""{Adresar}"" -p {Port} -k ""{Adresar}"" -c listen_addresses=127.0.0.1", False)
         Else
             Spusti("mariadb-install-db", $"--no-defaults --datadir=""{Adresar}"" --auth-root-authentication-method=normal --skip-test-db" & If(JeRoot, " --user=root", ""), True)
-            Proces = Spusti(If(File.Exists("/usr/sbin/mariadbd"), "/usr/sbin/mariadbd", "mariadbd"), $"--no-defaults --datadir=""{Adresar}"" --port={Port} --bind-address=127.0.0.1 --socket=""{Path.Combine(Adresar, "m.sock")}"" --skip-log-bin --innodb-strict-mode=0" & If(JeRoot, " --user=root", ""), False)
+            Proces = Spusti(If(File.Exists("/usr/sbin/mariadbd"), "/usr/sbin/mariadbd", "mariadbd"), $"--no-defaults --datadir=""{Adresar}"" --port={Port} --bind-address=127.0.0.1 --socket=""{Path.Combine(Adresar, "m.sock")}"" --skip-log-bin --innodb-strict-mode=0 --character-set-server=utf8mb4" & If(JeRoot, " --user=root", ""), False)
         End If
         CakajNaPort()
     End Sub

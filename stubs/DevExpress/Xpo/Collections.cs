@@ -48,7 +48,11 @@ namespace DevExpress.Xpo
         public string CriteriaString { get => CriteriaOperator.ToString(criteria); set => Criteria = CriteriaOperator.Parse(value); }
         /// <summary>A filter applied to the loaded objects in memory.</summary>
         public CriteriaOperator Filter { get => filter; set { filter = value; } }
-        public SortingCollection Sorting { get; set; } = new SortingCollection();
+        /// <summary>The sort order; changed on a loaded collection (or set to null: none), the loaded objects are sorted again in memory.</summary>
+        public SortingCollection Sorting { get => sorting; set => sorting = value ?? new SortingCollection(); }
+        SortingCollection sorting = new SortingCollection();
+        string zoradenePodla = "";
+        string PodpisZoradenia => string.Join(";", sorting.Select(s => s.PropertyName + " " + s.Direction));
         public int TopReturnedObjects { get; set; }
         public int SkipReturnedObjects { get; set; }
         public bool SelectDeleted { get; set; }
@@ -71,6 +75,7 @@ namespace DevExpress.Xpo
         {
             items.Clear();
             loaded = true;
+            zoradenePodla = PodpisZoradenia;
             if (!LoadingEnabled || Session == null || ObjectClassInfo == null) return;
             if (owner != null && Session.IsNewObject(owner)) { AddPendingChildren(); return; }
             CriteriaOperator crit = criteria;
@@ -87,6 +92,21 @@ namespace DevExpress.Xpo
             foreach (var o in Session.GetObjectsToSave().Cast<object>())
                 if (ObjectClassInfo.ClassType.IsInstanceOfType(o) && ReferenceEquals(back.GetValue(o), owner) && !items.Contains(o) && !Session.IsObjectMarkedDeleted(o)) items.Add(o);
         }
+        void ZoradVPamati()
+        {
+            zoradenePodla = PodpisZoradenia;
+            var ev = new ObjectEvaluator(Session);
+            IOrderedEnumerable<object> zoradene = null;
+            foreach (var s in sorting)
+            {
+                var sp = s; Func<object, object> kluc = o => ev.Evaluate(o, sp.Property);
+                bool zostupne = sp.Direction == SortingDirection.Descending;
+                zoradene = zoradene == null ? (zostupne ? items.OrderByDescending(kluc, Comparer<object>.Default) : items.OrderBy(kluc, Comparer<object>.Default))
+                    : (zostupne ? zoradene.ThenByDescending(kluc, Comparer<object>.Default) : zoradene.ThenBy(kluc, Comparer<object>.Default));
+            }
+            if (zoradene == null) return;
+            var zoznam = zoradene.ToList(); items.Clear(); items.AddRange(zoznam);
+        }
         internal void AddInternal(object o) { if (!items.Contains(o)) items.Add(o); }
         internal void RemoveInternal(object o) { items.Remove(o); }
         protected IList<object> Visible
@@ -94,6 +114,7 @@ namespace DevExpress.Xpo
             get
             {
                 Load();
+                if (PodpisZoradenia != zoradenePodla) ZoradVPamati();
                 if (ReferenceEquals(filter, null)) return items;
                 var ev = new ObjectEvaluator(Session);
                 return items.Where(o => ev.Fit(o, filter)).ToList();

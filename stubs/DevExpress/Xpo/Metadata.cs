@@ -176,7 +176,9 @@ namespace DevExpress.Xpo.Metadata
         public ICollection<XPMemberInfo> ObjectProperties => OwnMembers.Where(m => m.ReferenceType != null && m.IsPersistent).ToList();
         public ICollection<XPMemberInfo> CollectionProperties => OwnMembers.Where(m => m.IsAssociationList).ToList();
         public ICollection<XPMemberInfo> AssociationListProperties => CollectionProperties;
-        public XPMemberInfo FindMember(string name) => OwnMembers.FirstOrDefault(m => m.Name == name) ?? OwnMembers.FirstOrDefault(m => string.Equals(m.Name, name, StringComparison.OrdinalIgnoreCase));
+        /// <summary>By name; a Visual Basic auto-property is also found by its backing field's name ("_Name", as criteria may name it).</summary>
+        public XPMemberInfo FindMember(string name) => OwnMembers.FirstOrDefault(m => m.Name == name) ?? OwnMembers.FirstOrDefault(m => string.Equals(m.Name, name, StringComparison.OrdinalIgnoreCase))
+            ?? (name != null && name.Length > 1 && name[0] == '_' ? FindMember(name.Substring(1)) : null);
         /// <summary>Reads the class's members (and other public properties) of an object when a criteria expression is evaluated on it.</summary>
         public DevExpress.Data.Filtering.Helpers.EvaluatorContextDescriptor GetEvaluatorContextDescriptor() => new DevExpress.Data.Filtering.Helpers.EvaluatorContextDescriptorDefault(ClassType);
         public XPMemberInfo GetMember(string name) => FindMember(name) ?? throw new ArgumentException("Member '" + name + "' not found in " + FullName);
