@@ -1,0 +1,42 @@
+﻿Imports DevExpress.Data.Filtering
+Imports ObneDor.Fw.Base
+Imports ObneDor.Fw.Data
+Imports ObneDor.Fw.Win
+Imports ObneDor.EcoSun.Data
+
+Namespace EcoSun.Win.Pu
+    ''' <summary>
+    ''' g012c: this window is in no part; the bridges MostikWinPuDll/MostikWinJuDll open it. Written in the shape of the
+    ''' part's list windows (GridPokladna, GridPredkontaciaHB): a form hosting one grid panel.
+    ''' The kinds of assets (tDruhMajetok); a row opens in EditDruhMajetok.
+    ''' </summary>
+    Public Class GridDruhMajetku
+        Inherits bXtraFormEcoSun
+
+        Public Overrides Property ModulLock As eAplikaciaTyp = eAplikaciaTyp.Pu
+        Friend WithEvents UPanelGridDruhMajetku As uPanelGrid
+
+        Public Sub New(ByVal lAplikaciaWin As AplikaciaWin)
+            MyBase.New(lAplikaciaWin)
+            UPanelGridDruhMajetku = New uPanelGrid
+            UPanelGridDruhMajetku.Name = "UPanelGridDruhMajetku"
+            UPanelGridDruhMajetku.Dock = DockStyle.Fill
+            Controls.Add(UPanelGridDruhMajetku)
+            Name = "GridDruhMajetku"
+            Text = "Druhy majetku"
+        End Sub
+
+        Public Sub New(ByVal lAplikaciaWin As AplikaciaWin, ByVal lGridFormParametre As GridFormParametre)
+            Me.New(lAplikaciaWin)
+            GridFormParam = lGridFormParametre
+            RezimFormu = GridFormParam.RezimFormu
+        End Sub
+
+        Private Sub GridDruhMajetku_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+            If Systemove.IsDesignMode Then Exit Sub
+            Dim lUow As New UnitOfWorkEcoSun(AplikaciaData)
+            Dim lSource As New XPServerCollectionSourceSun(lUow, GetType(tDruhMajetok))
+            UPanelGridDruhMajetku.InitAsParent(lSource, GetType(EditDruhMajetok), AplikaciaWin, False, False)
+        End Sub
+    End Class
+End Namespace
