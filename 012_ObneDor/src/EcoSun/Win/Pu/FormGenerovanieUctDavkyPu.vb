@@ -233,7 +233,7 @@ Public Class FormGenerovanieUctDavkyPu
         Pokladna.Kluc = Guid.Empty
         ZoznamPokladni.Add(Pokladna.Kluc, Pokladna)
 
-        For Each xpo In xpvPokladne
+        For Each xpo As Object In xpvPokladne
 
             Pokladna = New PokladnaItem
             Pokladna.Cislo = xpo.Cislo
@@ -258,7 +258,7 @@ Public Class FormGenerovanieUctDavkyPu
         Banka.Kluc = Guid.Empty
         ZoznamBank.Add(Banka.Kluc, Banka)
 
-        For Each xpo In xpvBanky
+        For Each xpo As Object In xpvBanky
 
             Banka = New BankaItem
             Banka.Cislo = xpo.Cislo

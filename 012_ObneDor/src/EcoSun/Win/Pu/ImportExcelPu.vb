@@ -30,28 +30,28 @@ Namespace EcoSun.Win.Pu
             nTypExcelImportu = lTypExcelImportu
             Select Case lTypExcelImportu
 
-                Case TypExcelImportu.UctovnyRozvrh
+                Case TypExcelImportu.XlsImportPuUctovnyRozvrh
                     ImportXlsUctovnyRozvrh(OpenFileDialog)
 
-                Case TypExcelImportu.HospodarskeStrediska
+                Case TypExcelImportu.XlsImportHS
                     MyBase.ImportXlsHospodarskeStrediska(OpenFileDialog)
 
-                Case TypExcelImportu.UctovnyDennik
+                Case TypExcelImportu.XlsImportPuUctovnyDennik
                     ImportXlsUctovnyDennik(OpenFileDialog)
 
-                Case TypExcelImportu.BankovyDokladPolozky
+                Case TypExcelImportu.XlsImportBankovyDokladPol
                     ImportXlsPolozkyBankovyDoklad(OpenFileDialog)
 
-                Case TypExcelImportu.Predkontacie_PU
+                Case TypExcelImportu.XlsImportPuPredkontacie
                     ImportXlsPredkontaciePU(OpenFileDialog)
 
-                Case TypExcelImportu.MajetokHmotnyOdpisovany
+                Case TypExcelImportu.XlsImportPuMajetokOdpisovany
                     ImportXlsMajetokOdpisovany(OpenFileDialog)
 
-                Case TypExcelImportu.MajetokHmotnyOdpisovanyPohyby
+                Case TypExcelImportu.XlsImportPuMajetokOdpisovanyPohyby
                     ImportXlsMajetokOdpisovanyPohyby(OpenFileDialog)
 
-                Case TypExcelImportu.MajetokOstatny
+                Case TypExcelImportu.XlsImportPuMajetokOstatny
                     ImportXlsMajetokOstatny(OpenFileDialog)
 
                 Case Else
@@ -450,7 +450,7 @@ Namespace EcoSun.Win.Pu
 
                 ' When no layout fits, the log explains why, BolaChybaNejaka marks the run as
                 ' failed, and no row is read.
-                If IsEmpty(colDruhDokladu) Or IsEmpty(colCisloDokladu) Or IsEmpty(colDatum) Then
+                If ExtensionsString.IsEmpty(colDruhDokladu) Or ExtensionsString.IsEmpty(colCisloDokladu) Or ExtensionsString.IsEmpty(colDatum) Then
                     zapisLogovyRiadok("&CStĺpce musia byť zadané: Číslo dokladu, Druh dokladu, Dátum riadku denníka. Koniec bez importu. ")
                 Else
                     zapisLogovyRiadok("&CImport môže byť zadefinovaný tromi spôsobmi 1.: zadaný účet a suma, alebo 2.: zadané účty MD, DL a suma, alebo 3.: zadané účty MD, DL a sumy MD, DL. Spôsoby sa nesmú kombinovať. Koniec bez importu. ")
@@ -684,12 +684,12 @@ Namespace EcoSun.Win.Pu
             ' Simple entry layout: document type, number and date columns are set, MD and DAL
             ' account columns are set, and there is no single account column. Amounts come either
             ' from one Suma column alone or from both SumaMD and SumaDL, never from a mix.
-            JeImportJZ = ((IsNotEmpty(colDruhDokladu) And IsNotEmpty(colCisloDokladu) And IsNotEmpty(colDatum) And ((IsNotEmpty(colSuma) And IsEmpty(colSumaMD) And IsEmpty(colSumaDL)) Or (IsEmpty(colSuma) And IsNotEmpty(colSumaMD) And IsNotEmpty(colSumaDL)))) And (IsEmpty(colUcetAnalytika) And IsNotEmpty(colUcetAnalytikaMD) And IsNotEmpty(colUcetAnalytikaDL)))
+            JeImportJZ = ((ExtensionsString.IsNotEmpty(colDruhDokladu) And ExtensionsString.IsNotEmpty(colCisloDokladu) And ExtensionsString.IsNotEmpty(colDatum) And ((ExtensionsString.IsNotEmpty(colSuma) And ExtensionsString.IsEmpty(colSumaMD) And ExtensionsString.IsEmpty(colSumaDL)) Or (ExtensionsString.IsEmpty(colSuma) And ExtensionsString.IsNotEmpty(colSumaMD) And ExtensionsString.IsNotEmpty(colSumaDL)))) And (ExtensionsString.IsEmpty(colUcetAnalytika) And ExtensionsString.IsNotEmpty(colUcetAnalytikaMD) And ExtensionsString.IsNotEmpty(colUcetAnalytikaDL)))
         End Function
 
         Private Function JeImportJZSoSamostatnymiRiadkami(ByVal prvyRiadok As Integer, ByVal colUcetAnalytikaMD As String, ByVal colUcetAnalytikaDL As String) As Boolean
-            Dim jeMDUcet As Boolean = IsNotEmpty(GetCellValue(sheet, prvyRiadok, colUcetAnalytikaMD))
-            Dim jeDLUcet As Boolean = IsNotEmpty(GetCellValue(sheet, prvyRiadok, colUcetAnalytikaDL))
+            Dim jeMDUcet As Boolean = ExtensionsString.IsNotEmpty(GetCellValue(sheet, prvyRiadok, colUcetAnalytikaMD))
+            Dim jeDLUcet As Boolean = ExtensionsString.IsNotEmpty(GetCellValue(sheet, prvyRiadok, colUcetAnalytikaDL))
             ' True only when exactly one of the two cells is filled. Both filled, or both empty,
             ' means each row carries both sides.
             Return ((jeMDUcet Or jeDLUcet) AndAlso ((jeMDUcet AndAlso Not jeDLUcet) OrElse (jeDLUcet AndAlso Not jeMDUcet)))
@@ -699,9 +699,9 @@ Namespace EcoSun.Win.Pu
             ' Compound entry layout: one account column with both SumaMD and SumaDL, and no Suma
             ' or MD/DL account columns. Each sheet row becomes one ledger line. If neither this
             ' check nor JeImportJZ passes, nothing is imported.
-            JeImportZZ = (((IsNotEmpty(colDruhDokladu) And IsNotEmpty(colCisloDokladu) And IsNotEmpty(colDatum) _
-                        ) And (IsEmpty(colSuma) And IsNotEmpty(colSumaMD) And IsNotEmpty(colSumaDL)) _
-                        ) And (IsNotEmpty(colUcetAnalytika) And IsEmpty(colUcetAnalytikaMD) And IsEmpty(colUcetAnalytikaDL)))
+            JeImportZZ = (((ExtensionsString.IsNotEmpty(colDruhDokladu) And ExtensionsString.IsNotEmpty(colCisloDokladu) And ExtensionsString.IsNotEmpty(colDatum) _
+                        ) And (ExtensionsString.IsEmpty(colSuma) And ExtensionsString.IsNotEmpty(colSumaMD) And ExtensionsString.IsNotEmpty(colSumaDL)) _
+                        ) And (ExtensionsString.IsNotEmpty(colUcetAnalytika) And ExtensionsString.IsEmpty(colUcetAnalytikaMD) And ExtensionsString.IsEmpty(colUcetAnalytikaDL)))
         End Function
 
         ''' <summary>
@@ -754,7 +754,7 @@ Namespace EcoSun.Win.Pu
             Dim ImportovatPredkontaciu As Boolean = True
 
             ' The Kod and Nazov columns are required; without them nothing is imported.
-            If IsEmpty(colKod) Or IsEmpty(colNazov) Then
+            If ExtensionsString.IsEmpty(colKod) Or ExtensionsString.IsEmpty(colNazov) Then
                 zapisLogovyRiadok("&C Stĺpce musia byť zadané: Kód, Názov")
                 ImportovatPredkontaciu = False
             End If
@@ -935,7 +935,7 @@ Namespace EcoSun.Win.Pu
                 ' Each field is written only when its column is configured, so unconfigured
                 ' columns keep the card's current values. A configured name column overwrites the
                 ' name even with an empty cell.
-                If IsNotEmpty(colTyp) Then
+                If ExtensionsString.IsNotEmpty(colTyp) Then
                     ' "nehmotny" is tested first because it contains "hmotny". Swapping the two
                     ' branches would file every intangible asset as tangible. A value matching
                     ' neither word leaves the card's type unchanged.
@@ -947,24 +947,24 @@ Namespace EcoSun.Win.Pu
                 End If
                 ' Druh needs both a configured column and a value. An unknown code sets Druh to
                 ' Nothing.
-                If IsNotEmpty(rowDruh) AndAlso IsNotEmpty(colDruh) Then evid.Druh = uow.FindObject(Of tDruhMajetok)(CriteriaOperator.Parse($"{NameOf(tDruhMajetok.KodProdukcie)} = ?", rowDruh))
-                If IsNotEmpty(colNazov) Then evid.Nazov = rowNazov
-                If IsNotEmpty(colPopis) Then evid.TypPopis = rowPopis
-                If IsNotEmpty(colUcetMajetku) Then evid.UcetMajetku = DajUcet(rowUcetMajetku, uow)
-                If IsNotEmpty(colUcetOpravok) Then evid.UcetOpravok = DajUcet(rowUcetOpravok, uow)
-                If IsNotEmpty(colUcetOdpisov) Then evid.UcetOdpisov = DajUcet(rowUcetOdpisov, uow)
+                If ExtensionsString.IsNotEmpty(rowDruh) AndAlso ExtensionsString.IsNotEmpty(colDruh) Then evid.Druh = uow.FindObject(Of tDruhMajetok)(CriteriaOperator.Parse($"{NameOf(tDruhMajetok.KodProdukcie)} = ?", rowDruh))
+                If ExtensionsString.IsNotEmpty(colNazov) Then evid.Nazov = rowNazov
+                If ExtensionsString.IsNotEmpty(colPopis) Then evid.TypPopis = rowPopis
+                If ExtensionsString.IsNotEmpty(colUcetMajetku) Then evid.UcetMajetku = DajUcet(rowUcetMajetku, uow)
+                If ExtensionsString.IsNotEmpty(colUcetOpravok) Then evid.UcetOpravok = DajUcet(rowUcetOpravok, uow)
+                If ExtensionsString.IsNotEmpty(colUcetOdpisov) Then evid.UcetOdpisov = DajUcet(rowUcetOdpisov, uow)
                 ' The responsible person is matched by surname and is set only when the card has
                 ' none; an existing person is never replaced.
                 If evid.Zodpovedny Is Nothing AndAlso Not String.IsNullOrEmpty(colZodpovedny) Then evid.Zodpovedny = uow.FindObject(Of tOsoba)(CriteriaOperator.Parse($"{NameOf(tOsoba.Priezvisko)} = ?", rowZodpovedny))
-                If IsNotEmpty(colDatumNadobudnutia) Then evid.DatumNadobudnutia = rowDatumNadobudnutia
-                If IsNotEmpty(colNeodpisovany) Then evid.Neodpisovany = rowNeodpisovany
-                If IsNotEmpty(colVyrobca) Then evid.Vyrobca = rowVyrobca
-                If IsNotEmpty(colRokVyroby) Then evid.RokVyroby = rowRokVyroby
-                If IsNotEmpty(colSklad) Then evid.Sklad = rowSklad
-                If IsNotEmpty(colSkladovaKarta) Then evid.CisloSkladovejKarty = rowSkladovaKarta
+                If ExtensionsString.IsNotEmpty(colDatumNadobudnutia) Then evid.DatumNadobudnutia = rowDatumNadobudnutia
+                If ExtensionsString.IsNotEmpty(colNeodpisovany) Then evid.Neodpisovany = rowNeodpisovany
+                If ExtensionsString.IsNotEmpty(colVyrobca) Then evid.Vyrobca = rowVyrobca
+                If ExtensionsString.IsNotEmpty(colRokVyroby) Then evid.RokVyroby = rowRokVyroby
+                If ExtensionsString.IsNotEmpty(colSklad) Then evid.Sklad = rowSklad
+                If ExtensionsString.IsNotEmpty(colSkladovaKarta) Then evid.CisloSkladovejKarty = rowSkladovaKarta
 
                 'prepájanie HS podľa rowHS na tHS.Cislo
-                If IsNotEmpty(rowHS) Then
+                If ExtensionsString.IsNotEmpty(rowHS) Then
                     ' The HS is linked only when a record with that number exists; it is never
                     ' created here.
                     Dim dbHS = New XPQuery(Of tHS)(uow).FirstOrDefault(Function(s) s.Cislo = rowHS)
@@ -1147,7 +1147,7 @@ Namespace EcoSun.Win.Pu
                     If rowUctovnyOdpisPrvyRok.ToLower.Equals("alikvotne") Then
                         ie.UctovnyOdpis1rok = eMajetokOdpis1rok.Alikvotne
                     Else
-                        ie.UctovnyOdpis1rok = eMajetokOdpis1rok.Stale
+                        ie.UctovnyOdpis1rok = eMajetokOdpis1rok.Plnou_čiastkou
                     End If
                 End If
 
@@ -1165,15 +1165,15 @@ Namespace EcoSun.Win.Pu
         ''' value gives Nemenny.
         ''' </summary>
         Private Function DajEnumMajetokOdpis(ByVal rowDanovyOdpis As String) As eMajetokOdpis
-            If String.IsNullOrEmpty(rowDanovyOdpis) Then Return eMajetokOdpis.Nemenny
+            If String.IsNullOrEmpty(rowDanovyOdpis) Then Return eMajetokOdpis.Nezvolene
             If rowDanovyOdpis.ToLower.Contains("rovnomern") AndAlso rowDanovyOdpis.ToLower.Contains("mesa") Then
                 Return eMajetokOdpis.Rovnomerný
             ElseIf rowDanovyOdpis.ToLower.Contains("chlen") Then
-                Return eMajetokOdpis.Clenmesicny
+                Return eMajetokOdpis.Clenenym
             ElseIf rowDanovyOdpis.ToLower.Contains("nezmenen") Then
                 Return eMajetokOdpis.Nezmenený
             End If
-            Return eMajetokOdpis.Nemenny
+            Return eMajetokOdpis.Nezvolene
         End Function
 
         ''' <summary>
@@ -1314,7 +1314,7 @@ Namespace EcoSun.Win.Pu
         End Function
 
         Private Function NajdiAleboVytvorZakazku(ByVal uow As UnitOfWorkEcoSun, ByVal cislo As String) As tPripad
-            If IsEmpty(cislo) Then Return Nothing
+            If ExtensionsString.IsEmpty(cislo) Then Return Nothing
             cislo = cislo.Trim
 
             ' Truncating before both lookup and creation keeps them consistent. With a size of 10,
@@ -1333,7 +1333,7 @@ Namespace EcoSun.Win.Pu
         End Function
 
         Private Function NajdiAleboVytvorHS(ByVal uow As UnitOfWorkEcoSun, ByVal cislo As String) As tHS
-            If IsEmpty(cislo) Then Return Nothing
+            If ExtensionsString.IsEmpty(cislo) Then Return Nothing
             cislo = cislo.Trim
 
             ' Truncated before lookup for the same reason as the contract number, so a created HS
@@ -1351,7 +1351,7 @@ Namespace EcoSun.Win.Pu
         End Function
 
         Private Function NajdiAleboVytvorUcet(ByVal uow As UnitOfWorkEcoSun, ByVal ucet As String) As tUcetAnalytika
-            If IsEmpty(ucet) Then Return Nothing
+            If ExtensionsString.IsEmpty(ucet) Then Return Nothing
 
             ' The value is not trimmed here; callers trim it. A new analytic account created here
             ' gets no synthetic account, unlike the ones created by DajUcet.
@@ -1390,7 +1390,7 @@ Namespace EcoSun.Win.Pu
         ''' An empty type gives Nothing. Otherwise the type is found by Druh or created with it.
         ''' </summary>
         Private Function NajdiAleboVytvorDruhUctu(ByVal uow As UnitOfWorkEcoSun, ByVal druhDokladu As String) As tDruhUctDokladu
-            If IsEmpty(druhDokladu) Then Return Nothing
+            If ExtensionsString.IsEmpty(druhDokladu) Then Return Nothing
             Dim typ = uow.FindObject(Of tDruhUctDokladu)(CriteriaOperator.Parse("Druh = ?", druhDokladu))
             If typ Is Nothing Then
                 typ = New tDruhUctDokladu(uow)

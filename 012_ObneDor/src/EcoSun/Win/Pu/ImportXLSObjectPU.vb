@@ -27,23 +27,23 @@ Public Class ImportXLSObjectPU
         ' items are offered. Any other objekt adds no entries here.
         If objekt Is Nothing Then
 
-            PridajNovyTypImportu("Účtovný rozvrh", "PUUCTOVNYROZVRH", TypExcelImportu.RozvrhPU)
-            PridajNovyTypImportu("Účtovný denník", "PUUCTOVNYDENNIK", TypExcelImportu.DennikPU)
-            PridajNovyTypImportu("Hospodárske strediská", "HospodarskeStredisko", TypExcelImportu.HospodarskeStrediskoPU)
-            PridajNovyTypImportu("Saldo dokladov", "SALDODOKLADOV", TypExcelImportu.SaldoDokladov)
+            PridajNovyTypImportu("Účtovný rozvrh", "PUUCTOVNYROZVRH", TypExcelImportu.XlsImportPuUctovnyRozvrh)
+            PridajNovyTypImportu("Účtovný denník", "PUUCTOVNYDENNIK", TypExcelImportu.XlsImportPuUctovnyDennik)
+            PridajNovyTypImportu("Hospodárske strediská", "HospodarskeStredisko", TypExcelImportu.XlsImportHS)
+            PridajNovyTypImportu("Saldo dokladov", "SALDODOKLADOV", TypExcelImportu.XlsImportSaldoDokladov)
 
-            PridajNovyTypImportu("Používatelia", "UZIVATELIA", TypExcelImportu.Pouzivatelia)
-            PridajNovyTypImportu("Organizácie", "ORGANIZACIE", TypExcelImportu.Organizacie)
-            PridajNovyTypImportu("Predkontácie", "PUPREDKONTACIE", TypExcelImportu.Predkontacie)
+            PridajNovyTypImportu("Používatelia", "UZIVATELIA", TypExcelImportu.XlsImportUzivatelia)
+            PridajNovyTypImportu("Organizácie", "ORGANIZACIE", TypExcelImportu.XlsImportOrganizacie)
+            PridajNovyTypImportu("Predkontácie", "PUPREDKONTACIE", TypExcelImportu.XlsImportPuPredkontacie)
 
-            PridajNovyTypImportu("Odpisovaný majetok", "PUMAJETOKODPISOVANY", TypExcelImportu.PUMajetokOdpisovane)
-            PridajNovyTypImportu("Odpisovaný majetok - pohyby", "PUMAJETOKODPISOVANYPOHYBY", TypExcelImportu.PUMajetokOdpisovanePohyby)
-            PridajNovyTypImportu("Ostatný majetok", "PUMAJETOKOSTATNY", TypExcelImportu.PUMajetokOstatny)
+            PridajNovyTypImportu("Odpisovaný majetok", "PUMAJETOKODPISOVANY", TypExcelImportu.XlsImportPuMajetokOdpisovany)
+            PridajNovyTypImportu("Odpisovaný majetok - pohyby", "PUMAJETOKODPISOVANYPOHYBY", TypExcelImportu.XlsImportPuMajetokOdpisovanyPohyby)
+            PridajNovyTypImportu("Ostatný majetok", "PUMAJETOKOSTATNY", TypExcelImportu.XlsImportPuMajetokOstatny)
 
 
         Else
             If (TypeOf objekt Is tBankovyDoklad) Then
-                PridajNovyTypImportu("Položky bankového dokladu", "BANKOVYDOKLADPOL", TypExcelImportu.BankovyDoklad)
+                PridajNovyTypImportu("Položky bankového dokladu", "BANKOVYDOKLADPOL", TypExcelImportu.XlsImportBankovyDokladPol)
             End If
         End If
         MyBase.NaplnZoznamImportov()
