@@ -277,18 +277,18 @@ Public Class FormSkenovanieBlockovJu
                         ' for any other Uroven, to Znizena2. A type outside these three cases
                         ' leaves the row unchanged.
                         Select Case dphSadzba.TypDph
-                            Case eDphTyp.ZakladnaSazba
+                            Case eDphTyp.Základná
                                 pdPoz.DphSadzbaZakladna = dphSadzba
                                 pdPoz.ZakladZakladna = zaklad
-                            Case eDphTyp.ZnizenaSazba
-                                If dphSadzba.Uroven = eDphUroven.Znizena Then
+                            Case eDphTyp.Znížená
+                                If dphSadzba.Uroven = eDphUroven.Prvá Then
                                     pdPoz.DphSadzbaZnizena = dphSadzba
                                     pdPoz.ZakladZnizena = zaklad
                                 Else
                                     pdPoz.DphSadzbaZnizena2 = dphSadzba
                                     pdPoz.ZakladZnizena2 = zaklad
                                 End If
-                            Case eDphTyp.NulovaSazba
+                            Case eDphTyp.Nulová
                                 pdPoz.DphSadzbaNulova = dphSadzba
                                 pdPoz.ZakladNulova = If(zaklad <> 0, zaklad, If(spoluBezDph <> 0, spoluBezDph, 0))
                         End Select
@@ -323,20 +323,20 @@ Public Class FormSkenovanieBlockovJu
                         pdPoz.ZakladNulova = 0D
 
                         Select Case dphSadzba.TypDph
-                            Case eDphTyp.ZakladnaSazba
+                            Case eDphTyp.Základná
                                 pdPoz.DphSadzbaZakladna = dphSadzba
                                 ' In the itemised branch the item price goes to the Spolu columns,
                                 ' not to the bases.
                                 pdPoz.SpoluZakladna = poz.Price
-                            Case eDphTyp.ZnizenaSazba
-                                If dphSadzba.Uroven = eDphUroven.Znizena Then
+                            Case eDphTyp.Znížená
+                                If dphSadzba.Uroven = eDphUroven.Prvá Then
                                     pdPoz.DphSadzbaZnizena = dphSadzba
                                     pdPoz.SpoluZnizena = poz.Price
                                 Else
                                     pdPoz.DphSadzbaZnizena2 = dphSadzba
                                     pdPoz.SpoluZnizena2 = poz.Price
                                 End If
-                            Case eDphTyp.NulovaSazba
+                            Case eDphTyp.Nulová
                                 pdPoz.DphSadzbaZakladna = dphSadzba
                                 pdPoz.ZakladNulova = If(zaklad <> 0, zaklad, If(spoluBezDph <> 0, spoluBezDph, 0))
                         End Select
