@@ -188,6 +188,11 @@ namespace DevExpress.Web.ASPxTimer
             base.OnLoad(e);
             if (Enabled && Page != null && Page.IsPostBack) Tick?.Invoke(this, EventArgs.Empty);
         }
+        // The browser posts the page back when the interval is over (the post back raises Tick).
+        protected override void Render(HtmlTextWriter writer)
+        {
+            if (Enabled) writer.Write("<script>setTimeout(function(){{document.forms[0].submit();}},{0});</script>", Interval);
+        }
     }
 }
 namespace DevExpress.Web.ASPxHiddenField

@@ -1,8 +1,8 @@
 Imports System.Net
 
 ''' <summary> 019's log-in job over HTTP, as a browser does it. </summary>
+<Collection(WebKolekcia.Meno)>
 Public Class PrihlasenieTesty
-    Implements IClassFixture(Of WebEcoSun)
 
     Private ReadOnly W As WebEcoSun
 
@@ -12,6 +12,7 @@ Public Class PrihlasenieTesty
 
     <Fact>
     Public Sub AnonymNaPrihlasenieZleHesloOdmietnuteSpravnePusti()
+        W.NovaRelacia()
         Dim anonym = W.Ziskaj("default.aspx")
         Assert.Equal(HttpStatusCode.Found, anonym.StatusCode)
         Assert.EndsWith("/Forms/Login.aspx", anonym.Headers.Location.OriginalString)

@@ -19,7 +19,7 @@ Public Class WebEcoSun
     Public ReadOnly Prostredie As EcoSunProstredie
     Public ReadOnly Adresar As String = Path.Combine(Path.GetTempPath(), "ecosunweb-" & Guid.NewGuid().ToString("N"))
     Public ReadOnly Url As String
-    Public ReadOnly Klient As New HttpClient(New HttpClientHandler With {.AllowAutoRedirect = False, .CookieContainer = New CookieContainer()}) With {.Timeout = TimeSpan.FromMinutes(5)}
+    Public Property Klient As HttpClient = NovyKlient()
     Private ReadOnly Host As Process
 
     Public Sub New()
@@ -75,6 +75,31 @@ Public Class WebEcoSun
         Return port
     End Function
 
+    Private Shared Function NovyKlient() As HttpClient
+        Return New HttpClient(New HttpClientHandler With {.AllowAutoRedirect = False, .CookieContainer = New CookieContainer()}) With {.Timeout = TimeSpan.FromMinutes(5)}
+    End Function
+
+    ''' <summary> A new browser: no cookie, so the next request starts a new session (each test starts with one). </summary>
+    Public Sub NovaRelacia()
+        Klient = NovyKlient()
+    End Sub
+
+    ''' <summary> Logs the user in through the log-in page (a new session). </summary>
+    Public Sub Prihlas()
+        NovaRelacia()
+        Dim odpoved = PosliFormular("Forms/Login.aspx", New Dictionary(Of String, String) From {
+            {"ASPxTextBoxLoginMeno", Meno}, {"ASPxTextBoxHeslo", Heslo}, {"ASPxButtonPrihlasit", "Prihlásiť"}})
+        If odpoved.StatusCode <> HttpStatusCode.Found Then Throw New Exception("Not logged in: " & odpoved.Content.ReadAsStringAsync().Result)
+    End Sub
+
+    ''' <summary> The page's answer as text; an answer other than 200 fails with its text. </summary>
+    Public Function Text(cesta As String) As String
+        Dim odpoved = Ziskaj(cesta)
+        Dim telo = odpoved.Content.ReadAsStringAsync().Result
+        Assert.True(HttpStatusCode.OK = odpoved.StatusCode, cesta & ": " & odpoved.StatusCode.ToString() & vbLf & telo)
+        Return telo
+    End Function
+
     Public Function Ziskaj(cesta As String) As HttpResponseMessage
         Return Klient.GetAsync(Url & cesta).Result
     End Function
@@ -101,4 +126,11 @@ Public Class WebEcoSun
         Prostredie.Dispose()
         Server.Dispose()
     End Sub
+End Class
+
+''' <summary> One database and one host for all the test classes (making the database takes minutes). </summary>
+<CollectionDefinition(WebKolekcia.Meno)>
+Public Class WebKolekcia
+    Implements ICollectionFixture(Of WebEcoSun)
+    Public Const Meno As String = "EcoSunWeb"
 End Class
