@@ -73,16 +73,23 @@ namespace DevExpress.Web.ASPxMenu
         public int IndexOfName(string name) { return FindIndex(i => i.Name == name); }
     }
     // The menu's items (name, text, link, image, sub-items) are shown through the System.Web menu when it renders.
-    public class ASPxMenu : Menu
+    // The menu holds the System.Web menu it shows (not derived from it: the markup's <Items> then names one property).
+    [ParseChildren(true), PersistChildren(false)]
+    public class ASPxMenu : WebControl
     {
-        public new MenuItemCollection Items { get; } = new MenuItemCollection();
+        public MenuItemCollection Items { get; } = new MenuItemCollection();
+        public Orientation Orientation { get; set; } = Orientation.Horizontal;
         public string ClientInstanceName { get; set; }
         public ClientSideEvents ClientSideEvents { get; } = new ClientSideEvents();
         public JSProperties JSProperties { get; } = new JSProperties();
+        protected override HtmlTextWriterTag TagKey { get { return HtmlTextWriterTag.Div; } }
         protected override void OnPreRender(EventArgs e)
         {
-            base.Items.Clear();
-            Fill(base.Items, Items);
+            var menu = new Menu { Orientation = Orientation };
+            if (ID != null) menu.ID = ID + "_m";
+            Fill(menu.Items, Items);
+            Controls.Clear();
+            Controls.Add(menu);
             base.OnPreRender(e);
         }
         internal static void Fill(System.Web.UI.WebControls.MenuItemCollection target, MenuItemCollection items)

@@ -79,6 +79,14 @@ Public Class WebEcoSun
         Return New HttpClient(New HttpClientHandler With {.AllowAutoRedirect = False, .CookieContainer = New CookieContainer()}) With {.Timeout = TimeSpan.FromMinutes(5)}
     End Function
 
+    ''' <summary> The list of columns the grids show for the type (tZoznamStlpcov, as the program keeps it per table). </summary>
+    Public Shared Sub ZoznamStlpcov(uow As UnitOfWorkEcoSun, typ As Type, ParamArray stlpce As String())
+        Dim zoznam As New tZoznamStlpcov(uow) With {.Tabulka = typ.FullName, .Prednastaveny = 0}
+        For Each s In stlpce
+            zoznam.Stlpce.Add(New tStlpec(uow) With {.Stlpec = s, .GridCaptionSK = s})
+        Next
+    End Sub
+
     ''' <summary> A new browser: no cookie, so the next request starts a new session (each test starts with one). </summary>
     Public Sub NovaRelacia()
         Klient = NovyKlient()

@@ -103,7 +103,7 @@ Namespace EcoSun.Web
             ' Keeps the criteria as it was before security is merged in.
             iFixCriteria = CriteriaOperator.Parse(MyBase.Criteria)
             ' The merged criteria is cleaned up as text before it is assigned back.
-            Dim SecuritiCriteria As String = GlobalData.GetSecurityCriteria(Me, CriteriaOperator.Parse(MyBase.Criteria)).ToString.Replace("? And", "")
+            Dim SecuritiCriteria As String = If(GlobalData.GetSecurityCriteria(Me, CriteriaOperator.Parse(MyBase.Criteria))?.ToString, "?").Replace("? And", "")
             ' Unquotes a Kalendar condition that arrived as a string literal.
             SecuritiCriteria = SecuritiCriteria.Replace("'[Kalendar] = True'", "[Kalendar] = True")
             ' Unquotes a '[Typ] = n' literal, keeping only one character of the value. For
