@@ -100,12 +100,13 @@ Public Class WebEcoSun
         If odpoved.StatusCode <> HttpStatusCode.Found Then Throw New Exception("Not logged in: " & odpoved.Content.ReadAsStringAsync().Result)
     End Sub
 
-    ''' <summary> The page's answer as text; an answer other than 200 fails with its text. </summary>
+    ''' <summary> The page's answer as text, its HTML entities decoded (the grid encodes á as &amp;#225;); an answer other
+    ''' than 200 fails with its text. </summary>
     Public Function Text(cesta As String) As String
         Dim odpoved = Ziskaj(cesta)
         Dim telo = odpoved.Content.ReadAsStringAsync().Result
         Assert.True(HttpStatusCode.OK = odpoved.StatusCode, cesta & ": " & odpoved.StatusCode.ToString() & vbLf & telo)
-        Return telo
+        Return WebUtility.HtmlDecode(telo)
     End Function
 
     Public Function Ziskaj(cesta As String) As HttpResponseMessage
