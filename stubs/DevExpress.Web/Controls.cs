@@ -73,16 +73,23 @@ namespace DevExpress.Web.ASPxMenu
         public int IndexOfName(string name) { return FindIndex(i => i.Name == name); }
     }
     // The menu's items (name, text, link, image, sub-items) are shown through the System.Web menu when it renders.
-    public class ASPxMenu : Menu
+    // The menu holds the System.Web menu it shows (not derived from it: the markup's <Items> then names one property).
+    [ParseChildren(true), PersistChildren(false)]
+    public class ASPxMenu : WebControl
     {
-        public new MenuItemCollection Items { get; } = new MenuItemCollection();
+        public MenuItemCollection Items { get; } = new MenuItemCollection();
+        public Orientation Orientation { get; set; } = Orientation.Horizontal;
         public string ClientInstanceName { get; set; }
         public ClientSideEvents ClientSideEvents { get; } = new ClientSideEvents();
         public JSProperties JSProperties { get; } = new JSProperties();
+        protected override HtmlTextWriterTag TagKey { get { return HtmlTextWriterTag.Div; } }
         protected override void OnPreRender(EventArgs e)
         {
-            base.Items.Clear();
-            Fill(base.Items, Items);
+            var menu = new Menu { Orientation = Orientation };
+            if (ID != null) menu.ID = ID + "_m";
+            Fill(menu.Items, Items);
+            Controls.Clear();
+            Controls.Add(menu);
             base.OnPreRender(e);
         }
         internal static void Fill(System.Web.UI.WebControls.MenuItemCollection target, MenuItemCollection items)
@@ -187,6 +194,11 @@ namespace DevExpress.Web.ASPxTimer
         {
             base.OnLoad(e);
             if (Enabled && Page != null && Page.IsPostBack) Tick?.Invoke(this, EventArgs.Empty);
+        }
+        // The browser posts the page back when the interval is over (the post back raises Tick).
+        protected override void Render(HtmlTextWriter writer)
+        {
+            if (Enabled) writer.Write("<script>setTimeout(function(){{document.forms[0].submit();}},{0});</script>", Interval);
         }
     }
 }
