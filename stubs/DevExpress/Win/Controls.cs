@@ -18,7 +18,7 @@ namespace DevExpress.XtraEditors.Controls
     public enum ShowDropDown { SingleClick, DoubleClick, Never }
     public enum ResizeMode { Default, FrameResize, LiveResize }
     public enum PopupBorderStyles { Default, NoBorder, Simple, Flat, Style3D }
-    public enum BestFitMode { None, BestFit, BestFitResizePopup }
+    public enum BestFitMode { None, BestFit, BestFitResizePopup, Default }
     public enum SearchMode { AutoComplete, AutoFilter, OnlyInPopup, AutoSearch, AutoSuggest }
     public enum SpinStyles { Vertical, Horizontal }
     public enum CheckStyles { Standard, Radio, UserDefined, Style1, Style2, Style3, Style4, Style5, Style6, Style7, Style8, Style9, Style10, Style11, Style12, Style13, Style14, Style15, Style16, Light }

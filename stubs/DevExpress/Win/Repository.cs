@@ -254,7 +254,7 @@ namespace DevExpress.XtraEditors.Repository
     public partial class RepositoryItemLookUpEditBase : RepositoryItemPopupBaseAutoSearchEdit
     {
         object dataSource;
-        public object DataSource { get => dataSource; set { dataSource = value; OwnerEdit?.OnPropertiesChanged(); } }
+        public object DataSource { get => dataSource; set { dataSource = value; OwnerEdit?.OnPropertiesChanged(); (OwnerEdit as DevExpress.XtraEditors.LookUpEditBase)?.OnDataSourceChanged(); } }
         string displayMember = "", valueMember = "";
         public string DisplayMember { get => displayMember; set { displayMember = value ?? ""; OwnerEdit?.OnPropertiesChanged(); } }
         public string ValueMember { get => valueMember; set { valueMember = value ?? ""; OwnerEdit?.OnPropertiesChanged(); } }

@@ -26,7 +26,7 @@ namespace DevExpress.XtraTab
     public partial class TabPageCancelEventArgs : CancelEventArgs { public TabPageCancelEventArgs(XtraTabPage page, bool cancel) : base(cancel) { Page = page; } public XtraTabPage Page { get; } }
     public delegate void TabPageCancelEventHandler(object sender, TabPageCancelEventArgs e);
     public partial class PageAppearance { public AppearanceObject Header { get; } = new AppearanceObject(); public AppearanceObject HeaderActive { get; } = new AppearanceObject(); public AppearanceObject HeaderHotTracked { get; } = new AppearanceObject(); public AppearanceObject HeaderDisabled { get; } = new AppearanceObject(); public AppearanceObject PageClient { get; } = new AppearanceObject(); }
-    public partial class XtraTabPageImageOptions { public Image Image { get; set; } public object SvgImage { get; set; } public int ImageIndex { get; set; } = -1; public Size SvgImageSize { get; set; } }
+    public partial class XtraTabPageImageOptions { public object SvgImage { get; set; } public int ImageIndex { get; set; } = -1; public Size SvgImageSize { get; set; } }
     public partial class XtraTabPage : TabPage
     {
         public XtraTabPage() { }

@@ -3,6 +3,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.EcoSun.Data
 Imports ObneDor.Fw.Win
 Imports System.ComponentModel
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
     Partial Public Class EditODPFV

@@ -5,6 +5,7 @@ Imports ObneDor.EcoSun.Data.Fenrevel
 Imports DevExpress.Xpo
 Imports DevExpress.XtraEditors
 Imports ObneDor.EcoSun.Win
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditPDFD
 

@@ -6,6 +6,7 @@ Imports ObneDor.EcoSun.Data
 Imports ObneDor.Fw.Win
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditPE

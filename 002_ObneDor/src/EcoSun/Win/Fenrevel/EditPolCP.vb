@@ -6,6 +6,7 @@ Imports ObneDor.EcoSun.Data
 Imports ObneDor.EcoSun.Data.Fenrevel
 Imports ObneDor.Fw.Data
 Imports System.Windows.Forms
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditPolCP

@@ -5,6 +5,7 @@ Imports DevExpress.XtraEditors
 Imports ObneDor.EcoSun.Data
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditPolOVPFD

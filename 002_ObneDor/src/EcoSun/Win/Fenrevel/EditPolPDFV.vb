@@ -3,6 +3,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.EcoSun.Data
 Imports ObneDor.Fw.Win
 Imports System.Windows.Forms
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Public Class EditPolPDFV

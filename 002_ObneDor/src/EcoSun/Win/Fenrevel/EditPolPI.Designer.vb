@@ -57,7 +57,7 @@ Partial Class EditPolPI
         Me.BCalcEditKusyMJ = New ObneDor.Fw.Win.bCalcEdit()
         Me.lblMJ = New ObneDor.Fw.Win.bLabel()
         Me.BCalcEditPC = New ObneDor.EcoSun.Win.Fenrevel.bCalcEditPC()
-        Me.bSearchLookUpEditZakazka = New ObneDor.EcoSun.Win.Fenrevel.bSearchLookUpEditLinqPripad()
+        Me.bSearchLookUpEditZakazka = New ObneDor.EcoSun.Win.bSearchLookUpEditLinqPripad()
         Me.BSearchLookUpEditLinq1View = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.BCalcEditPC1 = New ObneDor.EcoSun.Win.Fenrevel.bCalcEditPC()
         Me.BLabelInfo = New ObneDor.Fw.Win.bLabelControl()

@@ -4,6 +4,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.XtraLayout.Customization
 Imports DevExpress.Data.Filtering
 Imports ObneDor.EcoSun.Data
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditVI

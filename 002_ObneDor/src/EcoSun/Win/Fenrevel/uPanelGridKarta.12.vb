@@ -15,6 +15,7 @@ Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Data.DataSpolFun
 Imports ObneDor.Fw.Win
 Imports ObneDor.EcoSun.Win
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridKarta

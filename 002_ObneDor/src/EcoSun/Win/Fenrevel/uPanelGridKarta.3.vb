@@ -17,6 +17,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.XtraEditors.Repository
 Imports ObneDor.EcoSun.Data.Fenrevel
 Imports ObneDor.EcoSun.Win.Fenrevel
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridKarta

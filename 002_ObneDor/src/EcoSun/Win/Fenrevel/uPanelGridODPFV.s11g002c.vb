@@ -15,7 +15,7 @@ Namespace EcoSun.Win.Fenrevel
     ''' dialogs), after its sister uPanelGridOVPFD (issued orders / received proformas), which turns orders into
     ''' receipts the way this one turns them into delivery notes and invoices.
     ''' </summary>
-    Public Class uPanelGridODPFV
+    Partial Public Class uPanelGridODPFV
         Inherits ObneDor.Fw.Win.uPanelGrid
 
         ''' <summary>Orders (Skladu, DC_Postfix "OD") or proformas (Faktury); set by GridODPFV.</summary>

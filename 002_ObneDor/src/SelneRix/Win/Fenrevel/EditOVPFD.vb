@@ -81,7 +81,7 @@ Partial Public Class EditOVPFD
             InitpuPanelGridPol()
             puPanelGridPol.DC_Postfix = "OV"
             page.AddPanel(puPanelGridPol, LayNew)
-            puPanelGridPol.InitAsChildEdit(EditObject, "Polozky", GetType(ObneDor.SelneRix.Win.Fenrevel.EditPolOVPFD), AplikaciaWin, True, Nothing, True)
+            puPanelGridPol.InitAsChildEdit(EditObject, "Polozky", GetType(ObneDor.EcoSun.Win.Fenrevel.EditPolOVPFD), AplikaciaWin, True, Nothing, True)
         ElseIf page Is BXtraTabSumar Then
             puPanelVycislenieDPH = New uPanelVycislenieDPH
             page.AddUserControl(puPanelVycislenieDPH, Nothing)

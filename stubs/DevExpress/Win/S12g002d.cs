@@ -1,0 +1,69 @@
+// g002d: members 002's document windows use that the stand-in lacked (one small file, to keep merges apart).
+using System;
+namespace DevExpress.XtraGrid.Views.Grid
+{
+    public delegate void CellMergeEventHandler(object sender, CellMergeEventArgs e);
+    /// <summary>Asks whether two vertically adjacent cells merge (the stand-in merges no cells, so it is not raised).</summary>
+    public class CellMergeEventArgs : EventArgs
+    {
+        public CellMergeEventArgs(int rowHandle1, int rowHandle2, Columns.GridColumn column, object cellValue1, object cellValue2)
+        { RowHandle1 = rowHandle1; RowHandle2 = rowHandle2; Column = column; CellValue1 = cellValue1; CellValue2 = cellValue2; }
+        public int RowHandle1 { get; }
+        public int RowHandle2 { get; }
+        public Columns.GridColumn Column { get; }
+        public object CellValue1 { get; }
+        public object CellValue2 { get; }
+        public bool Merge { get; set; }
+        public bool Handled { get; set; }
+    }
+    public partial class GridView
+    {
+        public event CellMergeEventHandler CellMerge { add { } remove { } }
+    }
+}
+namespace DevExpress.XtraEditors
+{
+    public partial class LookUpEditBase
+    {
+        /// <summary>Raised when Properties.DataSource is set.</summary>
+        public event EventHandler DataSourceChanged;
+        internal void OnDataSourceChanged() => DataSourceChanged?.Invoke(this, EventArgs.Empty);
+    }
+}
+namespace DevExpress.XtraLayout
+{
+    public partial class LayoutGroup
+    {
+        /// <summary>Whether the caption shows its image (kept as set; the stand-in draws no caption images).</summary>
+        public bool CaptionImageVisible { get; set; } = true;
+    }
+}
+namespace DevExpress.Skins
+{
+    public partial class Skin
+    {
+        /// <summary>The skin's colour for a system colour; the stand-in's skins use the system colours, so it is the colour itself.</summary>
+        public System.Drawing.Color TranslateColor(System.Drawing.Color color) => color;
+    }
+}
+namespace DevExpress.XtraTab
+{
+    /// <summary>As in DevExpress, a tab page's image options are image-collection options (designers cast them so).</summary>
+    public partial class XtraTabPageImageOptions : DevExpress.Utils.ImageCollectionImageOptions { }
+}
+namespace DevExpress.Utils
+{
+    public partial class ToolTipControllerShowEventArgs
+    {
+        /// <summary>Whether the tooltip hides by itself after its delay (kept as set).</summary>
+        public bool AutoHide { get; set; } = true;
+    }
+}
+namespace DevExpress.XtraGrid.Views.Grid
+{
+    public partial class GridView
+    {
+        /// <summary>The text typed so far in an incremental search; the stand-in keeps none, so it is empty.</summary>
+        public string GetIncrementalText() => "";
+    }
+}
