@@ -145,7 +145,7 @@ Namespace EcoSun.Win.Fenrevel
 					' set them back.
 					For Each riadkyDpH As tDphBase In lDoklad.DphPolozky
 						If riadkyDpH.CharakterPolozky = eCharakterPolozkyDph.VratenaZaloha Or riadkyDpH.CharakterPolozky = eCharakterPolozkyDph.VystavenaFaDaZaloha Then
-							riadkyDpH.CharakterPolozky = eCharakterPolozkyDph.Normalna
+							riadkyDpH.CharakterPolozky = eCharakterPolozkyDph.Základná
 						End If
 					Next
 

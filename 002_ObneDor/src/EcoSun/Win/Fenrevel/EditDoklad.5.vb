@@ -466,28 +466,28 @@ Partial Public Class EditDoklad
         If Not Me.pbLookUpEditKat1 Is Nothing Then
             ' PomocnyObjekt and the view criteria must use the same category slot and movement
             ' kind. Otherwise the helper and the list disagree.
-            pbLookUpEditKat1.PomocnyObjekt = New PomKateDokl(eKategoriaDokladu.Kategoria1, Led.Tpoh)
-            BindXpoLookupView(pbLookUpEditKat1, NameOf(tKategoriaDokladu.FieldsClass.Nazov), GetView(Of tKategoriaDokladu)(tKategoriaDokladu.GetCriteriaKategorieDokladu(Led.Tpoh, eKategoriaDokladu.Kategoria1), Nothing), eLayout.Kategoria1 & "!", New String() {NameOf(tKategoriaDokladu.FieldsClass.Nazov)}, 0)
+            pbLookUpEditKat1.PomocnyObjekt = New PomKateDokl(eKategoriaDokladu.Kat1, Led.Tpoh)
+            BindXpoLookupView(pbLookUpEditKat1, NameOf(tKategoriaDokladu.FieldsClass.Nazov), GetView(Of tKategoriaDokladu)(tKategoriaDokladu.GetCriteriaKategorieDokladu(Led.Tpoh, eKategoriaDokladu.Kat1), Nothing), eLayout.Kategoria1 & "!", New String() {NameOf(tKategoriaDokladu.FieldsClass.Nazov)}, 0)
         End If
 
         If Not Me.pbLookUpEditKat2 Is Nothing Then
-            pbLookUpEditKat2.PomocnyObjekt = New PomKateDokl(eKategoriaDokladu.Kategoria2, Led.Tpoh)
-            BindXpoLookupView(pbLookUpEditKat2, NameOf(tKategoriaDokladu.FieldsClass.Nazov), GetView(Of tKategoriaDokladu)(tKategoriaDokladu.GetCriteriaKategorieDokladu(Led.Tpoh, eKategoriaDokladu.Kategoria2), Nothing), eLayout.Kategoria2 & "!", New String() {NameOf(tKategoriaDokladu.FieldsClass.Nazov)}, 0)
+            pbLookUpEditKat2.PomocnyObjekt = New PomKateDokl(eKategoriaDokladu.Kat2, Led.Tpoh)
+            BindXpoLookupView(pbLookUpEditKat2, NameOf(tKategoriaDokladu.FieldsClass.Nazov), GetView(Of tKategoriaDokladu)(tKategoriaDokladu.GetCriteriaKategorieDokladu(Led.Tpoh, eKategoriaDokladu.Kat2), Nothing), eLayout.Kategoria2 & "!", New String() {NameOf(tKategoriaDokladu.FieldsClass.Nazov)}, 0)
         End If
 
         If Not Me.pbLookUpEditKat3 Is Nothing Then
-            pbLookUpEditKat3.PomocnyObjekt = New PomKateDokl(eKategoriaDokladu.Kategoria3, Led.Tpoh)
-            BindXpoLookupView(pbLookUpEditKat3, NameOf(tKategoriaDokladu.FieldsClass.Nazov), GetView(Of tKategoriaDokladu)(tKategoriaDokladu.GetCriteriaKategorieDokladu(Led.Tpoh, eKategoriaDokladu.Kategoria3), Nothing), eLayout.Kategoria3 & "!", New String() {NameOf(tKategoriaDokladu.FieldsClass.Nazov)}, 0)
+            pbLookUpEditKat3.PomocnyObjekt = New PomKateDokl(eKategoriaDokladu.Kat3, Led.Tpoh)
+            BindXpoLookupView(pbLookUpEditKat3, NameOf(tKategoriaDokladu.FieldsClass.Nazov), GetView(Of tKategoriaDokladu)(tKategoriaDokladu.GetCriteriaKategorieDokladu(Led.Tpoh, eKategoriaDokladu.Kat3), Nothing), eLayout.Kategoria3 & "!", New String() {NameOf(tKategoriaDokladu.FieldsClass.Nazov)}, 0)
         End If
 
         If Not Me.pbLookUpEditKat4 Is Nothing Then
-            pbLookUpEditKat4.PomocnyObjekt = New PomKateDokl(eKategoriaDokladu.Kategoria4, Led.Tpoh)
-            BindXpoLookupView(pbLookUpEditKat4, NameOf(tKategoriaDokladu.FieldsClass.Nazov), GetView(Of tKategoriaDokladu)(tKategoriaDokladu.GetCriteriaKategorieDokladu(Led.Tpoh, eKategoriaDokladu.Kategoria4), Nothing), eLayout.Kategoria4 & "!", New String() {NameOf(tKategoriaDokladu.FieldsClass.Nazov)}, 0)
+            pbLookUpEditKat4.PomocnyObjekt = New PomKateDokl(eKategoriaDokladu.Kat4, Led.Tpoh)
+            BindXpoLookupView(pbLookUpEditKat4, NameOf(tKategoriaDokladu.FieldsClass.Nazov), GetView(Of tKategoriaDokladu)(tKategoriaDokladu.GetCriteriaKategorieDokladu(Led.Tpoh, eKategoriaDokladu.Kat4), Nothing), eLayout.Kategoria4 & "!", New String() {NameOf(tKategoriaDokladu.FieldsClass.Nazov)}, 0)
         End If
 
         If Not Me.pbLookUpEditKat5 Is Nothing Then
-            pbLookUpEditKat5.PomocnyObjekt = New PomKateDokl(eKategoriaDokladu.Kategoria5, Led.Tpoh)
-            BindXpoLookupView(pbLookUpEditKat5, NameOf(tKategoriaDokladu.FieldsClass.Nazov), GetView(Of tKategoriaDokladu)(tKategoriaDokladu.GetCriteriaKategorieDokladu(Led.Tpoh, eKategoriaDokladu.Kategoria5), Nothing), eLayout.Kategoria5 & "!", New String() {NameOf(tKategoriaDokladu.FieldsClass.Nazov)}, 0)
+            pbLookUpEditKat5.PomocnyObjekt = New PomKateDokl(eKategoriaDokladu.Kat5, Led.Tpoh)
+            BindXpoLookupView(pbLookUpEditKat5, NameOf(tKategoriaDokladu.FieldsClass.Nazov), GetView(Of tKategoriaDokladu)(tKategoriaDokladu.GetCriteriaKategorieDokladu(Led.Tpoh, eKategoriaDokladu.Kat5), Nothing), eLayout.Kategoria5 & "!", New String() {NameOf(tKategoriaDokladu.FieldsClass.Nazov)}, 0)
         End If
 
         If Not Me.pbLookUpEditKat6 Is Nothing Then
@@ -495,8 +495,8 @@ Partial Public Class EditDoklad
             ' Under Obvofen, R documents take their category 6 list from movement kind O. The
             ' other categories still use Led.Tpoh.
             If AplikaciaData.SpolocneAppData.Obvofen And dok = eTpoh.R Then dok = eTpoh.O
-            pbLookUpEditKat6.PomocnyObjekt = New PomKateDokl(eKategoriaDokladu.Kategoria6, dok)
-            BindXpoLookupView(pbLookUpEditKat6, NameOf(tKategoriaDokladu.FieldsClass.Nazov), GetView(Of tKategoriaDokladu)(tKategoriaDokladu.GetCriteriaKategorieDokladu(dok, eKategoriaDokladu.Kategoria6), Nothing), eLayout.Kategoria6 & "!", New String() {NameOf(tKategoriaDokladu.FieldsClass.Nazov)}, 0)
+            pbLookUpEditKat6.PomocnyObjekt = New PomKateDokl(eKategoriaDokladu.Kat6, dok)
+            BindXpoLookupView(pbLookUpEditKat6, NameOf(tKategoriaDokladu.FieldsClass.Nazov), GetView(Of tKategoriaDokladu)(tKategoriaDokladu.GetCriteriaKategorieDokladu(dok, eKategoriaDokladu.Kat6), Nothing), eLayout.Kategoria6 & "!", New String() {NameOf(tKategoriaDokladu.FieldsClass.Nazov)}, 0)
         End If
 
         'Organizacna jednotka

@@ -142,19 +142,19 @@ Partial Public Class EditDokladExterny
         lSomFA = False
         If Me.ParentPanel IsNot Nothing Then
             If TypeOf Me.ParentPanel Is uPanelGridVe Then
-                If CType(Me.ParentPanel, uPanelGridVe).FaSkl = eFaSkl.Faktury Then lSomFA = True
+                If CType(Me.ParentPanel, uPanelGridVe).FaSkl = eFaSkl.FA Then lSomFA = True
             End If
             If TypeOf Me.ParentPanel Is uPanelGridRokVE Then
-                If CType(Me.ParentPanel, uPanelGridRokVE).FaSkl = eFaSkl.Faktury Then lSomFA = True
+                If CType(Me.ParentPanel, uPanelGridRokVE).FaSkl = eFaSkl.FA Then lSomFA = True
             End If
             If TypeOf Me.ParentPanel Is uPanelGridPe Then
-                If CType(Me.ParentPanel, uPanelGridPe).FaSkl = eFaSkl.Faktury Then lSomFA = True
+                If CType(Me.ParentPanel, uPanelGridPe).FaSkl = eFaSkl.FA Then lSomFA = True
             End If
             If TypeOf Me.ParentPanel Is uPanelGridODPFV Then
-                If CType(Me.ParentPanel, uPanelGridODPFV).FaSkl = eFaSkl.Faktury Then lSomFA = True
+                If CType(Me.ParentPanel, uPanelGridODPFV).FaSkl = eFaSkl.FA Then lSomFA = True
             End If
             If TypeOf Me.ParentPanel Is uPanelGridOVPFD Then
-                If CType(Me.ParentPanel, uPanelGridOVPFD).FaSkl = eFaSkl.Faktury Then lSomFA = True
+                If CType(Me.ParentPanel, uPanelGridOVPFD).FaSkl = eFaSkl.FA Then lSomFA = True
             End If
             'compatibilita
             If led IsNot Nothing AndAlso TypeOf led Is tDokladFS Then
@@ -711,13 +711,13 @@ Partial Public Class EditDokladExterny
                 CType(Me.pbCheckEditFAPF, DevExpress.XtraEditors.CheckEdit).Properties.ReadOnly = False
             End If
 
-            If FaSkl = Data.eFaSkl.Faktury Or FaSkl = Data.eFaSkl.Nezadane Then
+            If FaSkl = Data.eFaSkl.FA Or FaSkl = Data.eFaSkl.Nezadane Then
 
                 If pbCheckEditDLOBJ IsNot Nothing Then
                     CType(Me.pbCheckEditDLOBJ, DevExpress.XtraEditors.CheckEdit).Properties.ReadOnly = False
                 End If
 
-            ElseIf FaSkl = Data.eFaSkl.Skladove_doklady Or FaSkl = Data.eFaSkl.Nezadane Then
+            ElseIf FaSkl = Data.eFaSkl.SKL Or FaSkl = Data.eFaSkl.Nezadane Then
 
                 If pbCheckEditFAPF IsNot Nothing Then
                     CType(Me.pbCheckEditFAPF, DevExpress.XtraEditors.CheckEdit).Properties.ReadOnly = False
@@ -785,7 +785,7 @@ Partial Public Class EditDokladExterny
     Public Overridable Sub NastavDualneCheckBoxy()
 
         If EditMod = EditMod.Zapis Then
-            If FaSkl = Data.eFaSkl.Faktury Or FaSkl = Data.eFaSkl.Nezadane Then
+            If FaSkl = Data.eFaSkl.FA Or FaSkl = Data.eFaSkl.Nezadane Then
                 If pbCheckEditFAPF IsNot Nothing Then
                     If led?.Typ?.JeInternaObj Is Nothing OrElse led?.Typ?.JeInternaObj = False Then
                         CType(Me.pbCheckEditFAPF, DevExpress.XtraEditors.CheckEdit).Checked = True
@@ -798,7 +798,7 @@ Partial Public Class EditDokladExterny
                 End If
             End If
 
-            If FaSkl = Data.eFaSkl.Skladove_doklady Or FaSkl = Data.eFaSkl.Nezadane Then
+            If FaSkl = Data.eFaSkl.SKL Or FaSkl = Data.eFaSkl.Nezadane Then
                 If pbCheckEditDLOBJ IsNot Nothing Then
                     CType(Me.pbCheckEditDLOBJ, DevExpress.XtraEditors.CheckEdit).Checked = True
                 End If

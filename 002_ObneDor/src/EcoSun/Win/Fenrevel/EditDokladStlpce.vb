@@ -45,22 +45,22 @@ Public Class EditDokladStlpce
         ' it is. NastavViditelnost then skips too, so the labels keep their designer text.
         If Not ltParDokladStlpce Is Nothing Then
 
-            BLookUpEditXpc1.PomocnyObjekt = New EcoSun.Data.PomKateDokl(EcoSun.Data.eKategoriaDokladu.eK1, lDoklad.Tpoh)
+            BLookUpEditXpc1.PomocnyObjekt = New EcoSun.Data.PomKateDokl(EcoSun.Data.eKategoriaDokladu.Kat1, lDoklad.Tpoh)
             ' Each lookup lists only the categories for the document's movement type and this
             ' field's slot, and shows their name.
-            BindXpoLookupView(BLookUpEditXpc1, String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName), GetView(Of EcoSun.Data.tKategoriaDokladu)(EcoSun.Data.tKategoriaDokladu.GetCriteriaKategorieDokladu(lDoklad.Tpoh, EcoSun.Data.eKategoriaDokladu.eK1)), String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Kategoria1.PropertyName) & "!", New String() {EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName}, 0)
+            BindXpoLookupView(BLookUpEditXpc1, String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName), GetView(Of EcoSun.Data.tKategoriaDokladu)(EcoSun.Data.tKategoriaDokladu.GetCriteriaKategorieDokladu(lDoklad.Tpoh, EcoSun.Data.eKategoriaDokladu.Kat1)), String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Kategoria1.PropertyName) & "!", New String() {EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName}, 0)
 
-            BLookUpEditXpc2.PomocnyObjekt = New EcoSun.Data.PomKateDokl(EcoSun.Data.eKategoriaDokladu.eK2, lDoklad.Tpoh)
-            BindXpoLookupView(BLookUpEditXpc2, String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName), GetView(Of EcoSun.Data.tKategoriaDokladu)(EcoSun.Data.tKategoriaDokladu.GetCriteriaKategorieDokladu(lDoklad.Tpoh, EcoSun.Data.eKategoriaDokladu.eK2)), String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Kategoria2.PropertyName) & "!", New String() {EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName}, 0)
+            BLookUpEditXpc2.PomocnyObjekt = New EcoSun.Data.PomKateDokl(EcoSun.Data.eKategoriaDokladu.Kat2, lDoklad.Tpoh)
+            BindXpoLookupView(BLookUpEditXpc2, String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName), GetView(Of EcoSun.Data.tKategoriaDokladu)(EcoSun.Data.tKategoriaDokladu.GetCriteriaKategorieDokladu(lDoklad.Tpoh, EcoSun.Data.eKategoriaDokladu.Kat2)), String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Kategoria2.PropertyName) & "!", New String() {EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName}, 0)
 
-            BLookUpEditXpc3.PomocnyObjekt = New EcoSun.Data.PomKateDokl(EcoSun.Data.eKategoriaDokladu.eK3, lDoklad.Tpoh)
-            BindXpoLookupView(BLookUpEditXpc3, String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName), GetView(Of EcoSun.Data.tKategoriaDokladu)(EcoSun.Data.tKategoriaDokladu.GetCriteriaKategorieDokladu(lDoklad.Tpoh, EcoSun.Data.eKategoriaDokladu.eK3)), String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Kategoria3.PropertyName) & "!", New String() {EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName}, 0)
+            BLookUpEditXpc3.PomocnyObjekt = New EcoSun.Data.PomKateDokl(EcoSun.Data.eKategoriaDokladu.Kat3, lDoklad.Tpoh)
+            BindXpoLookupView(BLookUpEditXpc3, String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName), GetView(Of EcoSun.Data.tKategoriaDokladu)(EcoSun.Data.tKategoriaDokladu.GetCriteriaKategorieDokladu(lDoklad.Tpoh, EcoSun.Data.eKategoriaDokladu.Kat3)), String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Kategoria3.PropertyName) & "!", New String() {EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName}, 0)
 
-            BLookUpEditXpc4.PomocnyObjekt = New EcoSun.Data.PomKateDokl(EcoSun.Data.eKategoriaDokladu.eK4, lDoklad.Tpoh)
-            BindXpoLookupView(BLookUpEditXpc4, String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName), GetView(Of EcoSun.Data.tKategoriaDokladu)(EcoSun.Data.tKategoriaDokladu.GetCriteriaKategorieDokladu(lDoklad.Tpoh, EcoSun.Data.eKategoriaDokladu.eK4)), String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Kategoria4.PropertyName) & "!", New String() {EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName}, 0)
+            BLookUpEditXpc4.PomocnyObjekt = New EcoSun.Data.PomKateDokl(EcoSun.Data.eKategoriaDokladu.Kat4, lDoklad.Tpoh)
+            BindXpoLookupView(BLookUpEditXpc4, String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName), GetView(Of EcoSun.Data.tKategoriaDokladu)(EcoSun.Data.tKategoriaDokladu.GetCriteriaKategorieDokladu(lDoklad.Tpoh, EcoSun.Data.eKategoriaDokladu.Kat4)), String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Kategoria4.PropertyName) & "!", New String() {EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName}, 0)
 
-            BLookUpEditXpc5.PomocnyObjekt = New EcoSun.Data.PomKateDokl(EcoSun.Data.eKategoriaDokladu.eK5, lDoklad.Tpoh)
-            BindXpoLookupView(BLookUpEditXpc5, String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName), GetView(Of EcoSun.Data.tKategoriaDokladu)(EcoSun.Data.tKategoriaDokladu.GetCriteriaKategorieDokladu(lDoklad.Tpoh, EcoSun.Data.eKategoriaDokladu.eK5)), String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Kategoria5.PropertyName) & "!", New String() {EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName}, 0)
+            BLookUpEditXpc5.PomocnyObjekt = New EcoSun.Data.PomKateDokl(EcoSun.Data.eKategoriaDokladu.Kat5, lDoklad.Tpoh)
+            BindXpoLookupView(BLookUpEditXpc5, String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName), GetView(Of EcoSun.Data.tKategoriaDokladu)(EcoSun.Data.tKategoriaDokladu.GetCriteriaKategorieDokladu(lDoklad.Tpoh, EcoSun.Data.eKategoriaDokladu.Kat5)), String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Kategoria5.PropertyName) & "!", New String() {EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName}, 0)
 
             ' Only the sixth field may use a different movement type. Under Obvofen, production
             ' without packaging material uses the categories of production with packaging
@@ -75,8 +75,8 @@ Public Class EditDokladStlpce
                 NerobValidaciu = True
                 EditObject.AplikacnaLogikaVypnuta = True
             End If
-            BLookUpEditXpc6.PomocnyObjekt = New EcoSun.Data.PomKateDokl(EcoSun.Data.eKategoriaDokladu.eK6, ltpohPreKategoriu)
-            BindXpoLookupView(BLookUpEditXpc6, String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName), GetView(Of EcoSun.Data.tKategoriaDokladu)(EcoSun.Data.tKategoriaDokladu.GetCriteriaKategorieDokladu(ltpohPreKategoriu, EcoSun.Data.eKategoriaDokladu.eK6)), String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Kategoria6.PropertyName) & "!", New String() {EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName}, 0)
+            BLookUpEditXpc6.PomocnyObjekt = New EcoSun.Data.PomKateDokl(EcoSun.Data.eKategoriaDokladu.Kat6, ltpohPreKategoriu)
+            BindXpoLookupView(BLookUpEditXpc6, String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName), GetView(Of EcoSun.Data.tKategoriaDokladu)(EcoSun.Data.tKategoriaDokladu.GetCriteriaKategorieDokladu(ltpohPreKategoriu, EcoSun.Data.eKategoriaDokladu.Kat6)), String.Format(EcoSun.Data.tKategoriaDokladu.Fields.Kategoria6.PropertyName) & "!", New String() {EcoSun.Data.tKategoriaDokladu.Fields.Nazov.PropertyName}, 0)
 
             ' Appends the movement type to the window title.
             Text &= " - " & ltParDokladStlpce.TypPohybu.ToString

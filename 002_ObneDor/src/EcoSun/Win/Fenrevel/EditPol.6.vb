@@ -189,7 +189,7 @@ Partial Public Class EditPol
 				If EditPolozka IsNot Nothing Then
 					'Naplnim informaciu o manualnom zadani
 					EditPolozka.CenaManualneZadana = True
-					EditPolozka.PovodCeny = ePovodCeny.ManualneZadana
+					EditPolozka.PovodCeny = ePovodCeny.Manuálne_zadaná
 
 					If lVolatOdVypoctuPrepoctuObjem Then
 						Dim vratZkDph As Boolean = False

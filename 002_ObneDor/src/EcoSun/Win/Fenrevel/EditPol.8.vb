@@ -121,21 +121,21 @@ Partial Class EditPol
                 ' setting with no matching case leaves the price unchanged.
                 If EditPolozka.CenaBezDph = 0 OrElse BeziZmenaKarty Then
                     Select Case AplikaciaDataEcoSun.Nastavenia.GlobalOasis.ZapozicneDenZaCenu
-                        Case eAkaCenaTyp.Cena1
+                        Case eAkaCenaTyp.Cena_1
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph1
-                        Case eAkaCenaTyp.Cena2
+                        Case eAkaCenaTyp.Cena_2
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph2
-                        Case eAkaCenaTyp.Cena3
+                        Case eAkaCenaTyp.Cena_3
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph3
-                        Case eAkaCenaTyp.Cena4
+                        Case eAkaCenaTyp.Cena_4
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph4
-                        Case eAkaCenaTyp.Cena5
+                        Case eAkaCenaTyp.Cena_5
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph5
-                        Case eAkaCenaTyp.Cena6
+                        Case eAkaCenaTyp.Cena_6
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph6
-                        Case eAkaCenaTyp.Cena7
+                        Case eAkaCenaTyp.Cena_7
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph7
-                        Case eAkaCenaTyp.Cena8
+                        Case eAkaCenaTyp.Cena_8
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph8
                     End Select
                 End If

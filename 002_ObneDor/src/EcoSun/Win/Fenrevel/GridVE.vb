@@ -135,7 +135,7 @@ Namespace EcoSun.Win.Fenrevel
 
                 ' Saved column layouts are keyed by DC_Postfix, so delivery notes and invoices
                 ' keep separate item layouts.
-                If FaSkl = eFaSkl.Sklad Then
+                If FaSkl = eFaSkl.SKL Then
                     polvyicka.DC_Postfix = "VEDL"
 
                 Else
@@ -346,8 +346,8 @@ Namespace EcoSun.Win.Fenrevel
         Private Sub NastavTabZberneDL()
             ' Collected delivery notes apply only to invoices, so the tab is hidden for the stock
             ' view.
-            TabPageZberneDL.Visibility = UPanelGridVe.FaSkl = eFaSkl.Faktura
-            TabPageZberneDL.PageVisible = UPanelGridVe.FaSkl = eFaSkl.Faktura
+            TabPageZberneDL.Visibility = UPanelGridVe.FaSkl = eFaSkl.FA
+            TabPageZberneDL.PageVisible = UPanelGridVe.FaSkl = eFaSkl.FA
         End Sub
 
         Private Sub BTextEdit1_Validated(sender As Object, e As EventArgs) Handles BTextEditObjednavka.Validated

@@ -38,7 +38,7 @@ Public Class VyberTypuCeny
 
         ' AddEnum lists every level. The ones that must not be offered are removed next.
         BImageComboBoxEditCenovaHladina.Properties.Items.AddEnum(GetType(eCenoveHladiny))
-        BImageComboBoxEditCenovaHladina.OdstranItem(eCenoveHladiny.Nezadana)
+        BImageComboBoxEditCenovaHladina.OdstranItem(eCenoveHladiny.Žiadna_cena)
         If lZobrazZDokladu = False Then
             BImageComboBoxEditCenovaHladina.OdstranItem(eCenoveHladiny.ZDokladu)
         End If
@@ -133,9 +133,9 @@ Public Class VyberTypuCeny
         ' captions are rebuilt.
         If ParametrePreCeny IsNot Nothing AndAlso ParametrePreCeny.PotlacitNastavenieGridu = False Then
             If BCheckEditSDph.Checked Then
-                ParametrePreCeny.CenaVypocet = eDphVypocet.SDph
+                ParametrePreCeny.CenaVypocet = eDphVypocet.Zhora
             Else
-                ParametrePreCeny.CenaVypocet = eDphVypocet.BezDPH
+                ParametrePreCeny.CenaVypocet = eDphVypocet.Zdola
             End If
             If UzNastartoval Then
                 RefreshujGrid()
@@ -150,7 +150,7 @@ Public Class VyberTypuCeny
         ' ParametrePreCeny must be set before this call. Each assignment here fires the change
         ' handlers, which write the same values back.
         BImageComboBoxEditCenovaHladina.EditValue = ParametrePreCeny.CenovaHladina
-        BCheckEditSDph.Checked = ParametrePreCeny.CenaVypocet = eDphVypocet.SDph
+        BCheckEditSDph.Checked = ParametrePreCeny.CenaVypocet = eDphVypocet.Zhora
         BCheckEditSDph.Enabled = False
         BDateEditDatumPodKDnesnemuDatumu.Enabled = False
         BDateEditDatumPodKDnesnemuDatumu.EditValue = ParametrePreCeny.zaDatum

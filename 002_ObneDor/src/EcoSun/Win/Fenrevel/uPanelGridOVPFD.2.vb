@@ -392,7 +392,7 @@ Namespace EcoSun.Win.Fenrevel
         Private Sub PredEditForm_PredEditFormCreate(EditMod As EditMod, ByRef nespusti As Boolean) Handles Me.PredEditForm
             If EditMod = EditMod.NewCopy Then Exit Sub
             If Uow.AplikaciaData.AktualnyUzivatel.Pristup("PrijatPredfakturu") = ePristup.PRZp Then
-                If FaSkl = eFaSkl.Sklad Then
+                If FaSkl = eFaSkl.SKL Then
                     Info.Vystraha("Nemáte oprávnenie zapisovať predfaktúry došlé!")
                     If Not Systemove.ServisnyMod Then nespusti = True
                 End If

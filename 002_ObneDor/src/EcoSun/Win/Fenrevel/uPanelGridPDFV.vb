@@ -145,7 +145,7 @@ Public Class uPanelGridPDFV
                     ' With no focused row, the partner passed is Nothing.
                     SpolFunEs.ZobrazPartnera(Me, CType(EditDoklad, tDokladFenrevelShop)?.Organizacia)
                 Case Keys.F6
-                    If Me.BarButtonItemSaldo.Enabled Then urobUhraduSaldo(eAkeSaldo.Uhrada)
+                    If Me.BarButtonItemSaldo.Enabled Then urobUhraduSaldo(eAkeSaldo.Úhrada)
             End Select
 
         End If
@@ -230,7 +230,7 @@ Public Class uPanelGridPDFV
         End If
     End Sub
     Private Sub BarButtonItemUhrada_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemUhrada.ItemClick
-        urobUhraduSaldo(eAkeSaldo.Uhrada)
+        urobUhraduSaldo(eAkeSaldo.Úhrada)
     End Sub
     Private Sub BarButtonItemSaldo_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemSaldo.ItemClick
         urobUhraduSaldo(eAkeSaldo.Saldo)
@@ -247,9 +247,9 @@ Public Class uPanelGridPDFV
         Dim lfilter As CriteriaOperator = Nothing
         typVyberuzm = typVyberu
         If typVyberu = eTpoh.VyberUhradyOP Then
-            lfilter = CriteriaOperator.Parse("SumaPrePreddavok <> ? and Saldo.Typ=? and (Preddavok = ? or isnull(Preddavok)) and Typ = ? and (NeponukatDoPreddavku = ? or  isnull(NeponukatDoPreddavku)) ", 0, eTypNorritec.Odberatelia, False, eSaldoPolTyp.Uhrada, False)
+            lfilter = CriteriaOperator.Parse("SumaPrePreddavok <> ? and Saldo.Typ=? and (Preddavok = ? or isnull(Preddavok)) and Typ = ? and (NeponukatDoPreddavku = ? or  isnull(NeponukatDoPreddavku)) ", 0, eTypNorritec.Odberatelia, False, eSaldoPolTyp.Úhrada, False)
         ElseIf typVyberu = eTpoh.vyberUhradyoPF Then
-            lfilter = CriteriaOperator.Parse("SumaPrePreddavok <> ? and Saldo.Typ=? and (Preddavok = ? or isnull(Preddavok)) and Typ = ? and (NeponukatDoPreddavku = ? or  isnull(NeponukatDoPreddavku))", 0, eTypNorritec.Dodavatelia, False, eSaldoPolTyp.Uhrada, False)
+            lfilter = CriteriaOperator.Parse("SumaPrePreddavok <> ? and Saldo.Typ=? and (Preddavok = ? or isnull(Preddavok)) and Typ = ? and (NeponukatDoPreddavku = ? or  isnull(NeponukatDoPreddavku))", 0, eTypNorritec.Dodavatelia, False, eSaldoPolTyp.Úhrada, False)
         End If
 
 

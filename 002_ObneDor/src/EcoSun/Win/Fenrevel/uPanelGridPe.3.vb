@@ -274,7 +274,7 @@ Partial Public Class uPanelGridPe
                 Case Windows.Forms.Keys.Q
                     If Not BarButtonItemPrehOdbyObd.Enabled = False Then UkazBarButtonItemPrehOdbyObd(2)
                 Case Windows.Forms.Keys.F6 'F6
-                    If BarButtonItemUhrada.Enabled Then urobUhraduSaldo(eAkeSaldo.Uhrada)
+                    If BarButtonItemUhrada.Enabled Then urobUhraduSaldo(eAkeSaldo.Úhrada)
                 Case Windows.Forms.Keys.T ' T
                     VytlacPrepravnyDoklad()
                 Case Else
@@ -367,7 +367,7 @@ Partial Public Class uPanelGridPe
         Dim vysporiadatPF As Boolean = False
         ' Payments and balances apply only to invoices. Any other document only gets a warning.
         If EditDoklad.JeFA Then
-            If CoRobit = eAkeSaldo.Uhrada Then
+            If CoRobit = eAkeSaldo.Úhrada Then
                 ' The call with True only decides whether to offer settling. If the user agrees,
                 ' the call with False does the settling in place of the payment/balance dialog.
                 If uPanelGridObjednavkyFS.VysporiadatUhradyPF(CType(EditDoklad, tDokladPEVE), oAplikaciaWin, Me.ParentForm, True) Then
@@ -387,7 +387,7 @@ Partial Public Class uPanelGridPe
             GridView.RefreshRow(GridView.FocusedRowHandle)
             RefreshGrid()
         Else
-            If CoRobit = eAkeSaldo.Uhrada Then
+            If CoRobit = eAkeSaldo.Úhrada Then
                 Info.Vystraha("Úhradu je možné pridať len k faktúre.")
             Else
                 Info.Vystraha("Saldo je možné zobraziť len k faktúre.")

@@ -460,7 +460,7 @@ Namespace EcoSun.Win.Fenrevel
             lKarta = lPol.SkladKarta
             ' Needs a card of type Vyrobok or Sada with at least one component. Anything else gets
             ' the warning.
-            If (lKarta IsNot Nothing AndAlso (lKarta.Typ = eTypKarty.Vyrobok Or lKarta.Typ = eTypKarty.Sada) And lKarta.Komponenty.Count > 0) Then
+            If (lKarta IsNot Nothing AndAlso (lKarta.Typ = eTypKarty.Výrobok Or lKarta.Typ = eTypKarty.Sada) And lKarta.Komponenty.Count > 0) Then
                 Dim ListGridKomponentTree As GridKomponentTree = New GridKomponentTree(oAplikaciaWin, lKarta, Me)
                 ListGridKomponentTree.ShowDialog()
             Else

@@ -42,7 +42,7 @@ Partial Public Class uPanelGridPol
             Dim oPolozkaNaFaktureZapasu As tPolFS = TryCast(GridView.GetRow(row), tPol)
 
             'Pripočítam fikciu prirážky ku pôvodnej cene
-            If oPolozkaNaFaktureZapasu.SkladKarta.Katalog.Charakter = eCharakterKarty.skladova Then
+            If oPolozkaNaFaktureZapasu.SkladKarta.Katalog.Charakter = eCharakterKarty.Skladová Then
                 Dim povodnaNakupnaCena = oPolozkaNaFaktureZapasu.CenaBezDph
                 oPolozkaNaFaktureZapasu.CenaBezDph = oPolozkaNaFaktureZapasu.CenaBezDph * (100 + pocetPrirazok) / 100
 

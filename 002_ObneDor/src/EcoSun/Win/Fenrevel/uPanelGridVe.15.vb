@@ -217,7 +217,7 @@ Partial Public Class uPanelGridVe
                 Case Keys.D
                     VytlacDokladOznacene(AddressOf SpolFunES.VytlacDokladVE, 2, eTlacCezKlaves.Shift, Me, EditDoklad, "", False)
                 Case Keys.F6
-                    If BarButtonItemUhrada.Enabled Then urobUhraduSaldo(eAkeSaldo.uhrada)
+                    If BarButtonItemUhrada.Enabled Then urobUhraduSaldo(eAkeSaldo.Úhrada)
                 Case Keys.Q
                     If BarButtonItemPrehOdbyObd.Enabled Then UkazBarButtonItemPrehOdbyObd(1)
                 Case Keys.S

@@ -131,7 +131,7 @@ Partial Public Class uPanelGridPol
 
     Dim rowItem As tPol = CType(GridView.GetRow(idCh(0)), tPol)
 
-    If rowItem.SkladKarta.Typ <> eTypKarty.Neskladova Then
+    If rowItem.SkladKarta.Typ <> eTypKarty.Neskladová Then
       Info.Oznam("Vybraná položka musí byť neskladová")
       Exit Sub
     End If

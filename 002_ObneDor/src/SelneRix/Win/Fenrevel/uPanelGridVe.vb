@@ -91,7 +91,7 @@ Partial Public Class uPanelGridVe
 
         If EditDoklad.JeFA Then
             'Ak je to faktura, tak sa povesia pravidla ako je btn Uhrada an FA
-            If CoRobit = eAkeSaldo.Uhrada Then  'uhrada
+            If CoRobit = eAkeSaldo.Úhrada Then  'uhrada
                 ' The call with True only decides whether to ask. If the user agrees, the call
                 ' with False replaces the normal payment dialog. For Saldo the normal dialog is
                 ' always used.
@@ -113,7 +113,7 @@ Partial Public Class uPanelGridVe
             GridView.RefreshRow(GridView.FocusedRowHandle)
             RefreshGrid()
         Else
-            If CoRobit = eAkeSaldo.Uhrada Then
+            If CoRobit = eAkeSaldo.Úhrada Then
                 Info.Vystraha("Úhradu je možné pridať len k faktúre.")
             Else
                 Info.Vystraha("Saldo je možné zobraziť len k faktúre.")
@@ -342,7 +342,7 @@ Partial Public Class uPanelGridVe
     End Sub
 
     Private Sub BarButtonItemUhrada_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemUhrada.ItemClick
-        urobUhraduSaldo(eAkeSaldo.Uhrada)
+        urobUhraduSaldo(eAkeSaldo.Úhrada)
     End Sub
 
     Private Sub BarButtonItemSaldo_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemSaldo.ItemClick
