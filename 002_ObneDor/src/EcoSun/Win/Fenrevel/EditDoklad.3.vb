@@ -209,7 +209,7 @@ Partial Public Class EditDoklad
         If TypeOf EditObject Is tDokladVE Then
             ' True only for a tDokladVE whose TypZbernehoDokladu equals Nezbernovany. True selects
             ' MarzaFA and skips the goods margin and the caption block in VypisMarzu.
-            If CType(CType(EditObject, tDokladVE), tDokladPEVE).TypZbernehoDokladu = eTypZbernyDoklad.Nezbernovany Then
+            If CType(CType(EditObject, tDokladVE), tDokladPEVE).TypZbernehoDokladu = eTypZbernyDoklad.Doklad Then
                 lJeZberny = True
             End If
         End If

@@ -13,5 +13,12 @@ Namespace EcoSun.Win.Fenrevel
             MyBase.New(EDP)
             InitializeComponent()
         End Sub
+
+        ''' <summary>The form's application data as EcoSun's (the SelneRix halves and the item windows read it so, as on 014's AplikaciaWinEcoSun).</summary>
+        Public ReadOnly Property AplikaciaDataSelneRix As AplikaciaDataEcosun
+            Get
+                Return DirectCast(AplikaciaData, AplikaciaDataEcosun)
+            End Get
+        End Property
     End Class
 End Namespace

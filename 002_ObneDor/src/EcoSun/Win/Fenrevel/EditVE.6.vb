@@ -135,7 +135,7 @@ Partial Public Class EditVE
         If ADE.Nastavenia.GlobalOasis.UpozornitNaZmenuOrganizacieNaDokladoch Then
             If EditDokladVE Is Nothing OrElse EditDokladVE.Organizacia Is Nothing Then
             Else
-                If EditDokladVE.TypZbernehoDokladu = eTypZbernyDoklad.ZberneFa Then
+                If EditDokladVE.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA Then
                     If EditDokladVE.ZberneDl IsNot Nothing AndAlso EditDokladVE.ZberneDl.Count > 0 Then
                         Dim zoznamDLSInyhmOdberatelom As New List(Of String)
                         For Each dokladVe In EditDokladVE.ZberneDl
@@ -207,11 +207,11 @@ Partial Public Class EditVE
         End If
         BLayoutPripojitDLFA.ContentVisible = lSomFA
         ' Attaching delivery notes is not allowed in view mode or on a collective invoice.
-        ButtonPripojitDLFA.Enabled = EditMod <> EditMod.ZobrazitDokladVe AndAlso CType(EditDokladVE, tDokladPEVE).TypZbernehoDokladu <> eTypZbernyDoklad.ZberneFa
-        If puPanelGridDodacieListy IsNot Nothing Then puPanelGridDodacieListy.BarButtonItemVyberDL.Enabled = EditMod <> EditMod.ZobrazitDokladVe AndAlso CType(EditDokladVE, tDokladPEVE).TypZbernehoDokladu <> eTypZbernyDoklad.ZberneFa
+        ButtonPripojitDLFA.Enabled = EditMod <> EditMod.ZobrazitDokladVe AndAlso CType(EditDokladVE, tDokladPEVE).TypZbernehoDokladu <> eTypZbernyDoklad.ZbernaFA
+        If puPanelGridDodacieListy IsNot Nothing Then puPanelGridDodacieListy.BarButtonItemVyberDL.Enabled = EditMod <> EditMod.ZobrazitDokladVe AndAlso CType(EditDokladVE, tDokladPEVE).TypZbernehoDokladu <> eTypZbernyDoklad.ZbernaFA
         NastavTabZberneDL()
         If EditDokladVE.ZberneDl IsNot Nothing AndAlso EditDokladVE.ZberneDl.Count > 0 Then
-            If CType(EditDokladVE, tDokladPEVE).TypZbernehoDokladu = eTypZbernyDoklad.ZberneFa Then
+            If CType(EditDokladVE, tDokladPEVE).TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA Then
                 TabPageDodacieListy.Text = "Zberné dodacie listy"
             Else
                 TabPageDodacieListy.Text = "Pripojené dodacie listy"

@@ -25,7 +25,7 @@ Partial Public Class uPanelGridPe
         vraciaFunc &= oddelovac & "0" 'ProduktVerzia
         ' Every branch must append exactly four account fields, so the amounts and codes that
         ' follow stay at fixed positions.
-        If PolKontDph.DphSadzba.TypDph = eDphTyp.V Then
+        If PolKontDph.DphSadzba.TypDph = eDphTyp.Základná Then
             If PolKontDph.DphPlnenie.UcetDphZakladna IsNot Nothing Then
                 vraciaFunc &= oddelovac & PolKontDph.DphPlnenie.UcetDphZakladna.Syntetika.Ucet 'Ucet
                 ' The analytic part is the account string after its first three characters, e.g.
@@ -43,14 +43,14 @@ Partial Public Class uPanelGridPe
                 vraciaFunc &= oddelovac & "" 'ucetStredisko
                 vraciaFunc &= oddelovac & "" 'ucetZakazka
             End If
-        ElseIf PolKontDph.DphSadzba.TypDph = eDphTyp.Z Then
+        ElseIf PolKontDph.DphSadzba.TypDph = eDphTyp.Znížená Then
             Dim UcetNeprazdny As tUcetAnalytika = Nothing
             ' A Z rate at any level other than Znizena or DruhaZnizena leaves UcetNeprazdny
             ' Nothing. That case writes four empty account fields.
             Select Case PolKontDph.DphSadzba.Uroven
-                Case eDphUroven.Znizena
+                Case eDphUroven.Prvá
                     UcetNeprazdny = PolKontDph.DphPlnenie.UcetDphZnizena
-                Case eDphUroven.DruhaZnizena
+                Case eDphUroven.Druhá
                     UcetNeprazdny = PolKontDph.DphPlnenie.UcetDphDruhaZnizena
             End Select
             If UcetNeprazdny IsNot Nothing Then
@@ -81,19 +81,19 @@ Partial Public Class uPanelGridPe
         ' For credit notes the code depends only on TypDph. For other documents the Z rate also
         ' splits by Uroven, and any other combination writes an empty field.
         If PolKontDph.DokladFS.Dobropis Then
-            If PolKontDph.DphSadzba.TypDph = eDphTyp.V Then
+            If PolKontDph.DphSadzba.TypDph = eDphTyp.Základná Then
                 vraciaFunc &= oddelovac & "2508"
-            ElseIf PolKontDph.DphSadzba.TypDph = eDphTyp.Z Then
+            ElseIf PolKontDph.DphSadzba.TypDph = eDphTyp.Znížená Then
                 vraciaFunc &= oddelovac & "2506"
             Else
                 vraciaFunc &= oddelovac & "" 'specSymbol
             End If
         Else
-            If PolKontDph.DphSadzba.TypDph = eDphTyp.V Then
+            If PolKontDph.DphSadzba.TypDph = eDphTyp.Základná Then
                 vraciaFunc &= oddelovac & "19bA"
-            ElseIf PolKontDph.DphSadzba.TypDph = eDphTyp.Z And PolKontDph.DphSadzba.Uroven = eDphUroven.Znizena Then
+            ElseIf PolKontDph.DphSadzba.TypDph = eDphTyp.Znížená And PolKontDph.DphSadzba.Uroven = eDphUroven.Prvá Then
                 vraciaFunc &= oddelovac & "18A"
-            ElseIf PolKontDph.DphSadzba.TypDph = eDphTyp.Z And PolKontDph.DphSadzba.Uroven = eDphUroven.DruhaZnizena Then
+            ElseIf PolKontDph.DphSadzba.TypDph = eDphTyp.Znížená And PolKontDph.DphSadzba.Uroven = eDphUroven.Druhá Then
                 vraciaFunc &= oddelovac & "18aA"
             Else
                 vraciaFunc &= oddelovac & "" 'specSymbol
@@ -173,19 +173,19 @@ Partial Public Class uPanelGridPe
         Else
             If PolKontFS.DphSadzba IsNot Nothing Then
                 If PolKontFS.DokladFS.Dobropis Then
-                    If PolKontFS.DphSadzba.TypDph = eDphTyp.V Then
+                    If PolKontFS.DphSadzba.TypDph = eDphTyp.Základná Then
                         vraciaFunc &= oddelovac & "2403"
-                    ElseIf PolKontFS.DphSadzba.TypDph = eDphTyp.Z Then
+                    ElseIf PolKontFS.DphSadzba.TypDph = eDphTyp.Znížená Then
                         vraciaFunc &= oddelovac & "2401"
                     Else
                         vraciaFunc &= oddelovac & "V"
                     End If
                 Else
-                    If PolKontFS.DphSadzba.TypDph = eDphTyp.V Then
+                    If PolKontFS.DphSadzba.TypDph = eDphTyp.Základná Then
                         vraciaFunc &= oddelovac & "bA"
-                    ElseIf PolKontFS.DphSadzba.TypDph = eDphTyp.Z And PolKontFS.DphSadzba.Uroven = eDphUroven.Znizena Then
+                    ElseIf PolKontFS.DphSadzba.TypDph = eDphTyp.Znížená And PolKontFS.DphSadzba.Uroven = eDphUroven.Prvá Then
                         vraciaFunc &= oddelovac & "A"
-                    ElseIf PolKontFS.DphSadzba.TypDph = eDphTyp.Z And PolKontFS.DphSadzba.Uroven = eDphUroven.DruhaZnizena Then
+                    ElseIf PolKontFS.DphSadzba.TypDph = eDphTyp.Znížená And PolKontFS.DphSadzba.Uroven = eDphUroven.Druhá Then
                         vraciaFunc &= oddelovac & "aA"
                     Else
                         vraciaFunc &= oddelovac & "V"

@@ -6,6 +6,7 @@ Imports DevExpress.XtraPrinting
 Imports DevExpress.XtraTreeList
 Imports DevExpress.XtraBars
 Imports DevExpress.Utils
+Imports IFileLogger = ObneDor.EcoSun.Data.IFileLogger
 
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class uPanelGridVe

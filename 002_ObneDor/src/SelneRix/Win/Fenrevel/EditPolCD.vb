@@ -43,7 +43,7 @@ Public Class EditPolCD
         ' Add any initialization after the InitializeComponent() call.
         InitProperties()
         InitPolControls()
-        BarBackgroundColor = ObneDor.SelneRix.Data.Konstanty.BackColorCD
+        BarBackgroundColor = ObneDor.EcoSun.Data.Konstanty.BackColorCD
 
     End Sub
 

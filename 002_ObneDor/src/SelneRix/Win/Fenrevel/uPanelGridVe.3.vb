@@ -40,7 +40,7 @@ Partial Public Class uPanelGridVe
         If DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).Dobropis Then
             hlv = "381"
         Else
-            If DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladPEVE).TypZbernehoDokladu = SelneRix.Data.eTypZbernyDoklad.Pevny Then
+            If DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladPEVE).TypZbernehoDokladu = ObneDor.EcoSun.Data.eTypZbernyDoklad.Pevny Then
                 hlv = "380"
             Else
                 hlv = "385"
@@ -75,7 +75,7 @@ Partial Public Class uPanelGridVe
         hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).DatumSplatnosti.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).DatumSplatnosti.ToString("yyyyMMdd"), "")     'datum splatnosti
         riadok &= EdiNastavDlzkuRight(hlv, 8, True, True)
         ' Cash gives "10"; every other payment method gives "42".
-        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).FormaUhrady = SelneRix.Data.eFormaUhrady.Hotovost, "10", "42")     'spsob zapaty
+        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).FormaUhrady = ObneDor.EcoSun.Data.eFormaUhrady.Hotovost, "10", "42")     'spsob zapaty
         riadok &= EdiNastavDlzkuRight(hlv, 3, True, True)
         hlv = ""        'transportation|bill of lading
         riadok &= EdiNastavDlzkuRight(hlv, 15, True, True)
@@ -356,7 +356,7 @@ Partial Public Class uPanelGridVe
         If oAplikaciaData.SpolocneAppData.Telbevel = True Then
         Else
             hlv = ""
-            For Each pol In DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).Polozky.Cast(Of SelneRix.Data.tPolFS).OrderBy(Function(x) x.PoradieRiadku)  'podla poradia pri ukladani, nie podla vloženia
+            For Each pol In DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).Polozky.Cast(Of ObneDor.EcoSun.Data.tPolFS).OrderBy(Function(x) x.PoradieRiadku)  'podla poradia pri ukladani, nie podla vloženia
                 ' Any single self-assessed item sets "AE", and the loop stops at the first one.
                 ' Metro buyers always get a blank field.
                 If Not jeMetro AndAlso pol.TuzSamozdanenie Then hlv = "AE" : Exit For
