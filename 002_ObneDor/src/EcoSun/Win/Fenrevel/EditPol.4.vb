@@ -155,7 +155,7 @@ Partial Public Class EditPol
         If ParentDoklad.TpohExterny() OrElse (ParentDoklad.AplikaciaDataEcoSun.SpolocneAppData.Belrelin OrElse ParentDoklad.AplikaciaDataEcoSun.SpolocneAppData.Welsalio OrElse ParentDoklad.AplikaciaDataEcoSun.SpolocneAppData.Bratetra) AndAlso ParentDoklad.TpohInterny() AndAlso ParentDoklad.Organizacia IsNot Nothing Then
             ' The TypeOf test runs first through OrElse, so DirectCast is reached only for a
             ' tKartaSkladova. CenaKomponentuVSade alone is enough to bind the in-set price.
-            If (Not CenaKomponentuVSade AndAlso ParentDoklad.Typ?.CPvlastna AndAlso ParentDoklad.Tpoh = eTPOH._500 AndAlso (TypeOf EditPolozka.SkladKarta IsNot tKartaSkladova OrElse Not DirectCast(EditPolozka.SkladKarta, tKartaSkladova).NaCpKalkulovatAkoSadu)) OrElse
+            If (Not CenaKomponentuVSade AndAlso ParentDoklad.Typ?.CPvlastna AndAlso ParentDoklad.Tpoh = eTpoh.CP AndAlso (TypeOf EditPolozka.SkladKarta IsNot tKartaSkladova OrElse Not DirectCast(EditPolozka.SkladKarta, tKartaSkladova).NaCpKalkulovatAkoSadu)) OrElse
                 CenaKomponentuVSade = True Then
                 Me.BindXpoTextEdit(Me.pbCalcEditCena, "CenaBezDphVSade")
             Else

@@ -40,7 +40,7 @@ Partial Public Class EditVI
         End If
 
 
-        Dim obvykleSkin As Skin = TabSkins.GetSkin(DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveLookAndFeel)
+        Dim obvykleSkin As DevExpress.Skins.Skin = TabSkins.GetSkin(DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveLookAndFeel)
         If Not obvykleSkin Is Nothing Then
             BTextEditCisloDL.Properties.AppearanceReadOnly.BackColor = obvykleSkin.TranslateColor(SystemColors.Control)
             ' The empty middle section makes negatives use the first section, and the third hides

@@ -40,14 +40,14 @@ Public Class GridVyberObjadnavok
 
         ' Only received (400) and issued (450) orders get a name, caption and layout postfixes.
         Select Case typ
-            Case eTpoh._400_Objednavka_odberatela
+            Case eTpoh.OD_PFV
                 Name = "GridODVyber"
                 FaSkl = eFaSkl.Odberatel_Sklad
                 Me.Text = "Výber z prijatých objednávok"
                 UPanelGridVE.DC_Postfix = "OD_Vyber"
                 UPanelGridPolozky.DC_Postfix = "OD_Pol_Vyber"
                 UPanelGridPolozky.SchovajToolbar(False)
-            Case eTpoh._450_Objednavka_vystavena
+            Case eTpoh.OV_PFD
                 Name = "GridOVVyber"
                 FaSkl = eFaSkl.Odberatel_Sklad
                 Me.Text = "Výber z vystavených objednávok"
@@ -79,7 +79,7 @@ Public Class GridVyberObjadnavok
         UPanelGridVE.PovolenychViacOrg = (AplikaciaData.SpolocneAppData.LorleLor AndAlso (TypeOf lDokladObjednavky Is tDokladVI))
 
         Select Case typ
-            Case eTpoh._400_Objednavka_odberatela
+            Case eTpoh.OD_PFV
 
                 UrobNadpisRot(Text, True)
 
@@ -90,7 +90,7 @@ Public Class GridVyberObjadnavok
                 zdrojvsetok = New XPServerCollectionSourceSun(uow2, GetType(tDokladODPFV), Criteria, False)
                 UPanelGridVE.InitAsParent(zdrojvsetok, GetType(EditODPFV), AplikaciaWin, False, False)
 
-            Case eTpoh._450_Objednavka_vystavena
+            Case eTpoh.OV_PFD
                 UrobNadpisRot(Text, True)
                 zdrojvsetok = New XPServerCollectionSourceSun(uow2, GetType(tDokladOVPFD), Criteria, False)
                 UPanelGridVE.InitAsParent(zdrojvsetok, GetType(EditOVPFD), AplikaciaWin, False, False)
@@ -237,7 +237,7 @@ Public Class GridVyberObjadnavok
     ''' </summary>
     Private Function ZobrazitVyrobnePrikazy() As Boolean
         Return CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.OdbytHotovychVyrobkovPodlaObjednavok AndAlso
-               typ = eTpoh._400_Objednavka_odberatela AndAlso
+               typ = eTpoh.OD_PFV AndAlso
                CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.FenrevelModulyRozsirenaVyroba
     End Function
 

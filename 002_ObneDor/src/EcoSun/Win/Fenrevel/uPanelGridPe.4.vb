@@ -86,7 +86,7 @@ Namespace EcoSun.Win.Fenrevel
         Public Sub SubGenerAutoPredkontacii()
             ' Generates automatic postings for all document types, then reloads the grid to show
             ' them.
-            SpolfunOasis.SubGAPredkontacii(Me.oAplikaciaWin, eTpoh.Vsetky)
+            SpolfunOasis.SubGAPredkontacii(Me.oAplikaciaWin, eTpoh.ALL)
             RefreshGrid()
         End Sub
 
@@ -98,7 +98,7 @@ Namespace EcoSun.Win.Fenrevel
 
             Dim Prehl As New FormDokladPrehlady(oAplikaciaWin)
 
-            Prehl.UkazPrehladyKarty(lPrehladCislo, eTpoh.Vsetky)
+            Prehl.UkazPrehladyKarty(lPrehladCislo, eTpoh.ALL)
             Prehl.ShowDialog()
             Prehl.Dispose()
 
