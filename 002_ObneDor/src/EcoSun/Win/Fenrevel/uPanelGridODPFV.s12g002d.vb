@@ -14,6 +14,16 @@ Namespace EcoSun.Win.Fenrevel
     Partial Public Class uPanelGridODPFV
         Public Event Selectovanie(ByVal oznacil As Boolean)
         Public VyberPreImport As Boolean = False
+        ''' <summary>The document the orders are picked for (GridVyberObjadnavok, GridVyberObjednavokZalletec).</summary>
+        Public parentDoklad As tDoklad
+        ''' <summary>Whether orders of more than one organization may be picked (GridVyberObjadnavok: LorleLor into an issue).</summary>
+        Public PovolenychViacOrg As Boolean = False
+        ''' <summary>Set off by the picker (the order-state rule of choosing); kept as set.</summary>
+        Public UplatnenieVyberStavODPFV As Boolean = True
+        ''' <summary>Set by the picker for Pelvino; kept as set.</summary>
+        Public LimitBarButtonVisibility As Boolean = False
+        ''' <summary>The picker's "all orders" item (disabled when the target document already has items); not placed on a bar.</summary>
+        Friend WithEvents BarEditItemVsetkyObj As New DevExpress.XtraBars.BarEditItem()
 
         Private Sub GridView_SelectionChanged(ByVal sender As Object, ByVal e As DevExpress.Data.SelectionChangedEventArgs) Handles GridView.SelectionChanged
             If VyberPreImport Then
