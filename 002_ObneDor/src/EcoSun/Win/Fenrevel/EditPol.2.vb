@@ -178,7 +178,7 @@ Partial Public Class EditPol : Inherits _frmEditDetail
         End If
 
         ' Non-stock items list every unit instead of the direction-specific ones.
-        If Katalog.Charakter = eCharakterKarty.csNeskladova Then
+        If Katalog.Charakter = eCharakterKarty.Neskladová Then
             ZoznamMJ = Katalog.VsetkyMJPreNeskladove
         Else
             'Tallafen doplni MJ podla sortimentu

@@ -163,7 +163,7 @@ Partial Public Class EditPol
 
     Private Shared Function JeKomponentSady(polozka As tPol) As Boolean
         ' The VyrobokOid must not be empty, because it links the component to its set's row.
-        Return polozka IsNot Nothing AndAlso polozka.CharakterPolozky = eCharakterPolozky.KOMPONENT_KARTY_V_SADE AndAlso Not polozka.VyrobokOid.IsEmpty
+        Return polozka IsNot Nothing AndAlso polozka.CharakterPolozky = eCharakterPolozky.KomponentSady AndAlso Not polozka.VyrobokOid.IsEmpty
     End Function
 
     Private Shared Function DajRodicovskuSadu(komponent As tPol) As tPol
@@ -172,7 +172,7 @@ Partial Public Class EditPol
         ' The set head carries the same VyrobokOid and the same KOMPONENT character as its
         ' components. The first matching row is taken, and it only counts if it passes the set
         ' checks below.
-        Dim sada = komponent.DokladFenrevel.PolozkyBase.Cast(Of tPol).FirstOrDefault(Function(polozka) polozka.VyrobokOid.Equals(komponent.VyrobokOid) AndAlso Not polozka.VyrobokOid.IsEmpty AndAlso polozka.CharakterPolozky = eCharakterPolozky.KOMPONENT_KARTY_V_SADE AndAlso polozka.DokladFenrevel Is komponent.DokladFenrevel)
+        Dim sada = komponent.DokladFenrevel.PolozkyBase.Cast(Of tPol).FirstOrDefault(Function(polozka) polozka.VyrobokOid.Equals(komponent.VyrobokOid) AndAlso Not polozka.VyrobokOid.IsEmpty AndAlso polozka.CharakterPolozky = eCharakterPolozky.KomponentSady AndAlso polozka.DokladFenrevel Is komponent.DokladFenrevel)
 
         ' Nothing when the first match is not a set card with components.
         Return If(JeSadaSKomponentmi(sada) OrElse JeSkladovaKartaKalkulovanaAkoSada(sada), sada, Nothing)
@@ -253,7 +253,7 @@ Partial Public Class EditPol
             If PolPC = 0 Then Exit Sub
             ' The set's own row is left out by Oid. A row whose document type is Nothing makes
             ' CPvlastna = False evaluate to Nothing, so that row is left out as well.
-            Dim Polozky = komponent.DokladFenrevel.PolozkyBase.Cast(Of tPol).Where(Function(polozka) Not polozka.VyrobokOid.IsEmpty AndAlso polozka.VyrobokOid.Equals(sada.VyrobokOid) AndAlso polozka.CharakterPolozky = eCharakterPolozky.KOMPONENT_KARTY_V_SADE AndAlso polozka.DokladFenrevel.Typ?.CPvlastna = False AndAlso polozka.Oid <> sada.Oid)
+            Dim Polozky = komponent.DokladFenrevel.PolozkyBase.Cast(Of tPol).Where(Function(polozka) Not polozka.VyrobokOid.IsEmpty AndAlso polozka.VyrobokOid.Equals(sada.VyrobokOid) AndAlso polozka.CharakterPolozky = eCharakterPolozky.KomponentSady AndAlso polozka.DokladFenrevel.Typ?.CPvlastna = False AndAlso polozka.Oid <> sada.Oid)
             ' Weighted average per set unit. Components 2 x 10 and 1 x 5 with a set quantity of 1
             ' give 25; the same components with a set quantity of 5 give 5.
             sada.CenaBezDph = Polozky.Sum(Function(polozka) (polozka.Prijem + polozka.Vydaj) * polozka.CenaBezDphVSade) / PolPC

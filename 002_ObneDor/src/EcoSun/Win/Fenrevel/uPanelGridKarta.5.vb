@@ -143,7 +143,7 @@ Partial Public Class uPanelGridKarta
         ElseIf Me.ObjectType Is GetType(tKartaObal) Then
             Charakter = eCharakterKarty.Obal
         ElseIf Me.ObjectType Is GetType(tKartaKomis) Then
-            Charakter = eCharakterKarty.Komisná
+            Charakter = eCharakterKarty.Komis
         End If
 
         NastavFilterSkladu()

@@ -933,7 +933,7 @@ Public Class uPanelGridObjednavkyFS
                 ut.DatumPovodnejUhrady = Uhrada.Datum
                 ut.Doklad = pFaVysporiadanie
                 ut.PredfakturaCislo = objFS.Objednavka.CisloPF
-                ut.Uhrada = Uhrada
+                ut.Payment = Uhrada
                 ut.Pouzite = Uhrada.UhradyVysporiadane.Sum(Function(x) x.Uhrada)
                 ut.CMPouzite = Uhrada.UhradyVysporiadane.Sum(Function(x) x.CmUhrada)
                 'Podmienka znižovania základu daň z príjmov, aby sa odpočítalo aktuálne vyúčtovanie
@@ -955,7 +955,7 @@ Public Class uPanelGridObjednavkyFS
                 ut.CmNaDoklade = Math.Round(cmNadoklade, 2, MidpointRounding.AwayFromZero)
                 ut.CmUzUhradene = Math.Round(celkovaVHotovosti, 2, MidpointRounding.AwayFromZero)
                 'ak je vysporiadanie plne, neukladam ju sem
-                If ut.Uhrada.Uhrada <> ut.Pouzite Or ut.Uhrada.CmUhrada <> ut.CMPouzite Then
+                If ut.Payment.Uhrada <> ut.Pouzite Or ut.Payment.CmUhrada <> ut.CMPouzite Then
                     uhradyNaVysporiadanie.Add(ut)
                     lPocet += 1
                 End If
@@ -986,7 +986,7 @@ Public Class uPanelGridObjednavkyFS
                         ut.DatumPovodnejUhrady = dokladOBJ.Datum
                         ut.Doklad = pFaVysporiadanie
                         ut.PredfakturaCislo = dokladOBJ.CisloPF
-                        ut.Uhrada = uhrada
+                        ut.Payment = uhrada
                         ut.Pouzite = uhrada.UhradyVysporiadane.Sum(Function(x) x.Uhrada)
                         ut.CMPouzite = uhrada.UhradyVysporiadane.Sum(Function(x) x.CmUhrada)
                         ut.Preddavok = uhrada.Preddavok
@@ -1010,10 +1010,10 @@ Public Class uPanelGridObjednavkyFS
         For Each uhrVysporiadatUhr In uhradyNaVysporiadanie
             ' The opening-balance settled value counts as already used, so it lowers what this
             ' payment can still cover.
-            uhrVysporiadatUhr.Pouzite += uhrVysporiadatUhr.Uhrada.PocStavVysporiadaniaZalohHodnota
+            uhrVysporiadatUhr.Pouzite += uhrVysporiadatUhr.Payment.PocStavVysporiadaniaZalohHodnota
 
-            poumvysporiadat = uhrVysporiadatUhr.Uhrada.Uhrada - uhrVysporiadatUhr.Pouzite
-            poumvysporiadatCM = uhrVysporiadatUhr.Uhrada.CmUhrada - uhrVysporiadatUhr.CMPouzite
+            poumvysporiadat = uhrVysporiadatUhr.Payment.Uhrada - uhrVysporiadatUhr.Pouzite
+            poumvysporiadatCM = uhrVysporiadatUhr.Payment.CmUhrada - uhrVysporiadatUhr.CMPouzite
 
             If uhrVysporiadatUhr.NezobrazovatKolko Then
             Else
@@ -1027,25 +1027,25 @@ Public Class uPanelGridObjednavkyFS
                     ' Foreign-currency invoices allocate on the CM amounts and derive the domestic
                     ' amount at the payment's own rate, rounded to 2 decimals.
                     If poumvysporiadatCM > TrebaVysporiadatHostovosti Then
-                        uhrVysporiadatUhr.CmKolko = TrebaVysporiadatHostovosti
+                        uhrVysporiadatUhr.CmAmount = TrebaVysporiadatHostovosti
                         TrebaVysporiadatHostovosti = 0
                     Else
-                        uhrVysporiadatUhr.CmKolko = poumvysporiadatCM
+                        uhrVysporiadatUhr.CmAmount = poumvysporiadatCM
                         TrebaVysporiadatHostovosti = TrebaVysporiadatHostovosti - poumvysporiadatCM
                     End If
-                    uhrVysporiadatUhr.Kolko = PrepoctyOasis.DajCenuZoZahranicnej(uhrVysporiadatUhr.CmKolko, uhrVysporiadatUhr.Uhrada.Kurz, eZaokruhlenie.EnumDec2)
+                    uhrVysporiadatUhr.Amount = PrepoctyOasis.DajCenuZoZahranicnej(uhrVysporiadatUhr.CmAmount, uhrVysporiadatUhr.Payment.Kurz, eZaokruhlenie.EnumDec2)
 
                 Else
                     ' Domestic invoices allocate on domestic amounts and derive the CM amount at
                     ' the payment's rate.
                     If poumvysporiadat > TrebaVysporiadat Then
-                        uhrVysporiadatUhr.Kolko = TrebaVysporiadat
+                        uhrVysporiadatUhr.Amount = TrebaVysporiadat
                         TrebaVysporiadat = 0
                     Else
-                        uhrVysporiadatUhr.Kolko = poumvysporiadat
+                        uhrVysporiadatUhr.Amount = poumvysporiadat
                         TrebaVysporiadat = TrebaVysporiadat - poumvysporiadat
                     End If
-                    uhrVysporiadatUhr.CmKolko = PrepoctyOasis.DajCenuZTuzemskej(uhrVysporiadatUhr.Kolko, uhrVysporiadatUhr.Uhrada.Kurz, eZaokruhlenie.EnumDec2)
+                    uhrVysporiadatUhr.CmAmount = PrepoctyOasis.DajCenuZTuzemskej(uhrVysporiadatUhr.Amount, uhrVysporiadatUhr.Payment.Kurz, eZaokruhlenie.EnumDec2)
                 End If
             End If
         Next
@@ -1079,7 +1079,7 @@ Public Class uPanelGridObjednavkyFS
             ' One settlement saldo item is written per row with a non-zero Kolko. ZdrojovaUhradaPF
             ' links it to the source payment, and DajUhradyNaVymaz later uses that link to find
             ' what to remove when an order is unlinked.
-            For Each vysporiadanie As tVysporiadatUhrady In uhradyNaVysporiadanie.Where(Function(x) x.Kolko <> 0)
+            For Each vysporiadanie As tVysporiadatUhrady In uhradyNaVysporiadanie.Where(Function(x) x.Amount <> 0)
                 uch = New tSaldoPol(pFaVysporiadanie.Uow)
                 uch.Saldo = pFaVysporiadanie.Saldo
                 uch.OidZdroj = pFaVysporiadanie.Oid
@@ -1087,21 +1087,21 @@ Public Class uPanelGridObjednavkyFS
                 uch.RokZdroja = pFaVysporiadanie.AplikaciaDataEcoSun.ROT.AppRok.Rok
                 uch.Typ = eSaldoPolTyp.Vuhrada
                 uch.Datum = vysporiadanie.Datum
-                uch.Uhrada = vysporiadanie.Kolko
+                uch.Uhrada = vysporiadanie.Amount
                 uch.FormaUhrady = eFormaUhrady.Vysporiadanie
                 uch.DruhDokladu = pFaVysporiadanie.DruhUctDokladu
                 uch.CisloDokladu = CType(pFaVysporiadanie, tDokladFS).CisloFa
-                uch.Ucet = vysporiadanie.Uhrada.Saldo.Ucet
-                uch.HS = vysporiadanie.Uhrada.HS
-                uch.ZdrojovaUhradaPF = vysporiadanie.Uhrada
-                uch.zPreddavku = vysporiadanie.Uhrada.Preddavok
+                uch.Ucet = vysporiadanie.Payment.Saldo.Ucet
+                uch.HS = vysporiadanie.Payment.HS
+                uch.ZdrojovaUhradaPF = vysporiadanie.Payment
+                uch.zPreddavku = vysporiadanie.Payment.Preddavok
                 uch.zPredfaktury = True
-                uch.PreddavokOid = vysporiadanie.Uhrada.PreddavokOid
-                uch.PreddavokRok = vysporiadanie.Uhrada.PreddavokRok
-                uch.CudziaMena = vysporiadanie.Uhrada.CudziaMena
-                uch.Kurz = vysporiadanie.Uhrada.Kurz
-                uch.Mena = vysporiadanie.Uhrada.Mena
-                uch.CmUhrada = vysporiadanie.CmKolko
+                uch.PreddavokOid = vysporiadanie.Payment.PreddavokOid
+                uch.PreddavokRok = vysporiadanie.Payment.PreddavokRok
+                uch.CudziaMena = vysporiadanie.Payment.CudziaMena
+                uch.Kurz = vysporiadanie.Payment.Kurz
+                uch.Mena = vysporiadanie.Payment.Mena
+                uch.CmUhrada = vysporiadanie.CmAmount
 
                 Dim PrvaObjednavkaDF As Object
                 If pFaVysporiadanie IsNot Nothing AndAlso CType(pFaVysporiadanie, tDokladFS).Objednavky.Count Then
@@ -1130,11 +1130,11 @@ Public Class uPanelGridObjednavkyFS
 
                 ' Advance documents living in another unit of work are marked modified and
                 ' collected so each of those units of work is committed exactly once.
-                If vysporiadanie.Uhrada.DokladPDF IsNot Nothing Then
-                    vysporiadanie.Uhrada.DokladPDF.SetModified()
-                    If vysporiadanie.Uhrada.DokladPDF.Uow IsNot pFaVysporiadanie.Uow Then
-                        If Not listUnitOfWork.Contains(vysporiadanie.Uhrada.DokladPDF.Uow) Then
-                            listUnitOfWork.Add(vysporiadanie.Uhrada.DokladPDF.Uow)
+                If vysporiadanie.Payment.DokladPDF IsNot Nothing Then
+                    vysporiadanie.Payment.DokladPDF.SetModified()
+                    If vysporiadanie.Payment.DokladPDF.Uow IsNot pFaVysporiadanie.Uow Then
+                        If Not listUnitOfWork.Contains(vysporiadanie.Payment.DokladPDF.Uow) Then
+                            listUnitOfWork.Add(vysporiadanie.Payment.DokladPDF.Uow)
                         End If
                     End If
                 End If
@@ -1161,7 +1161,7 @@ Public Class uPanelGridObjednavkyFS
             NenuloveUhrady.Add(uhrada)
         Next
 
-        Dim KolkoNenulove As Decimal = NenuloveUhrady.Select(Function(u) u).Sum(Function(x) x.Kolko)
+        Dim KolkoNenulove As Decimal = NenuloveUhrady.Select(Function(u) u).Sum(Function(x) x.Amount)
         If KolkoNenulove = 0 Then
         End If
 

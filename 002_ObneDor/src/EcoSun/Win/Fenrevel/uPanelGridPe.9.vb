@@ -221,7 +221,7 @@ Partial Public Class uPanelGridPe
                     If polozka.SkladKarta IsNot Nothing AndAlso polozka.Katalog IsNot Nothing Then
                         Dim katalogKarta = uowZapis.GetObjectByKey(Of tKatalog)(polozka.Katalog.Oid)
 
-                        If katalogKarta IsNot Nothing AndAlso (katalogKarta.Charakter = eCharakterKarty.Sklad Or katalogKarta.Charakter = eCharakterKarty.Neskladová) Then
+                        If katalogKarta IsNot Nothing AndAlso (katalogKarta.Charakter = eCharakterKarty.Skladová Or katalogKarta.Charakter = eCharakterKarty.Neskladová) Then
                             polozka.CenaBezDphPredZlP = pol.CenaBezDph * (1 + prirazkaObrarel / 100)
 
                             ' ON1 is spread per unit before the markup. For example, price 10, ON1

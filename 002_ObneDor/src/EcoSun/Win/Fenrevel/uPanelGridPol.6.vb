@@ -20,41 +20,41 @@ Namespace EcoSun.Win.Fenrevel
 #Region "Aktualizácia cien"
 
         Private Sub BarButtonItemAktCien1_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemAktCien1.ItemClick
-            AktualizujCeny(eCenoveHladiny.P1)
+            AktualizujCeny(eCenoveHladiny.Cena_1)
         End Sub
 
         Private Sub BarButtonItemAktCien2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemAktCien2.ItemClick
-            AktualizujCeny(eCenoveHladiny.P2)
+            AktualizujCeny(eCenoveHladiny.Cena_2)
         End Sub
 
         Private Sub BarButtonItemAktCien3_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemAktCien3.ItemClick
-            AktualizujCeny(eCenoveHladiny.P3)
+            AktualizujCeny(eCenoveHladiny.Cena_3)
         End Sub
 
         Private Sub BarButtonItemAktCien4_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemAktCien4.ItemClick
-            AktualizujCeny(eCenoveHladiny.P4)
+            AktualizujCeny(eCenoveHladiny.Cena_4)
         End Sub
 
         Private Sub BarButtonItemAktCien5_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemAktCien5.ItemClick
-            AktualizujCeny(eCenoveHladiny.P5)
+            AktualizujCeny(eCenoveHladiny.Cena_5)
         End Sub
 
         Private Sub BarButtonItemAktCien6_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemAktCien6.ItemClick
-            AktualizujCeny(eCenoveHladiny.P6)
+            AktualizujCeny(eCenoveHladiny.Cena_6)
         End Sub
 
         Private Sub BarButtonItemAktCien7_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemAktCien7.ItemClick
-            AktualizujCeny(eCenoveHladiny.P7)
+            AktualizujCeny(eCenoveHladiny.Cena_7)
         End Sub
 
         Private Sub BarButtonItemAktCien8_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemAktCien8.ItemClick
-            AktualizujCeny(eCenoveHladiny.P8)
+            AktualizujCeny(eCenoveHladiny.Cena_8)
         End Sub
         ''' <summary>
         ''' The purchase level N goes through the same sales-price permission check as P1 to P8.
         ''' </summary>
         Private Sub BarButtonItemAktCienNakup_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemAktCienNakup.ItemClick
-            AktualizujCeny(eCenoveHladiny.N)
+            AktualizujCeny(eCenoveHladiny.Nákupná_cena)
         End Sub
 
         ''' <summary>
@@ -207,7 +207,7 @@ Namespace EcoSun.Win.Fenrevel
                 Exit Sub
             End If
 
-            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.P1
+            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.Cena_1
         End Sub
 
         Private Sub BarButtonItemNastavCenovuHladinu2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemNastavCenovuHladinu2.ItemClick
@@ -216,7 +216,7 @@ Namespace EcoSun.Win.Fenrevel
                 Exit Sub
             End If
 
-            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.P2
+            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.Cena_2
         End Sub
 
         Private Sub BarButtonItemNastavCenovuHladinu3_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemNastavCenovuHladinu3.ItemClick
@@ -225,7 +225,7 @@ Namespace EcoSun.Win.Fenrevel
                 Exit Sub
             End If
 
-            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.P3
+            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.Cena_3
         End Sub
 
         Private Sub BarButtonItemNastavCenovuHladinu4_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemNastavCenovuHladinu4.ItemClick
@@ -234,7 +234,7 @@ Namespace EcoSun.Win.Fenrevel
                 Exit Sub
             End If
 
-            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.P4
+            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.Cena_4
         End Sub
 
         Private Sub BarButtonItemNastavCenovuHladinu5_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemNastavCenovuHladinu5.ItemClick
@@ -243,7 +243,7 @@ Namespace EcoSun.Win.Fenrevel
                 Exit Sub
             End If
 
-            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.P5
+            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.Cena_5
         End Sub
 
         Private Sub BarButtonItemNastavCenovuHladinu6_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemNastavCenovuHladinu6.ItemClick
@@ -252,7 +252,7 @@ Namespace EcoSun.Win.Fenrevel
                 Exit Sub
             End If
 
-            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.P6
+            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.Cena_6
         End Sub
 
         Private Sub BarButtonItemNastavCenovuHladinu7_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemNastavCenovuHladinu7.ItemClick
@@ -261,7 +261,7 @@ Namespace EcoSun.Win.Fenrevel
                 Exit Sub
             End If
 
-            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.P7
+            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.Cena_7
         End Sub
 
         Private Sub BarButtonItemNastavCenovuHladinu8_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemNastavCenovuHladinu8.ItemClick
@@ -270,7 +270,7 @@ Namespace EcoSun.Win.Fenrevel
                 Exit Sub
             End If
 
-            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.P8
+            EditDoklad.DocasnaCenovaHladina = eCenoveHladiny.Cena_8
         End Sub
 
 #End Region

@@ -337,7 +337,7 @@ Partial Public Class uPanelGridKarta
                             Exit Sub
                         End If
                     Case GetType(tKartaSkladova)
-                        .IDKarty = eCharakterKarty.sklad
+                        .IDKarty = eCharakterKarty.Skladová
                     Case GetType(tKartaNeskladova)
                         .IDKarty = eCharakterKarty.neskladom
                     Case GetType(tKartaObal)
