@@ -67,3 +67,19 @@ namespace DevExpress.XtraGrid.Views.Grid
         public string GetIncrementalText() => "";
     }
 }
+namespace DevExpress.XtraGrid.Editors
+{
+    /// <summary>The search lookup's popup control with its find box; the stand-in's popup forms hold none, so searches for it find nothing.</summary>
+    public partial class SearchEditLookUpPopup : System.Windows.Forms.Control
+    {
+        public DevExpress.XtraEditors.TextEdit FindTextBox { get; } = new DevExpress.XtraEditors.TextEdit();
+    }
+}
+namespace DevExpress.XtraEditors
+{
+    public partial class TextBoxMaskBox
+    {
+        /// <summary>The editor that owns this text box (its parent editor, or Nothing).</summary>
+        public BaseEdit OwnerEdit => Parent as BaseEdit;
+    }
+}
