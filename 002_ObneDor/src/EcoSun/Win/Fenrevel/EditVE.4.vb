@@ -276,7 +276,7 @@ Partial Public Class EditVE
         If Me.EDP.EditMod = EditMod.Edit Then 'SSC4272 - ak je uz vytvoreny tPokPol zauctovany so spesl. formou @poklad back office tPolDoklad@ 
             ' Once any payment made by terminal is posted, the accounting-date editor is disabled.
             ' This applies only in edit mode; a new document keeps it enabled.
-            Me.BDateEditDatUctPln.Enabled = Not EditDokladVE.Uhrady.Any(Function(p) p.FormaUhrady = eFormaUhrady.Terminal And p.ZauctUhr)
+            Me.BDateEditDatUctPln.Enabled = Not EditDokladVE.Uhrady.Any(Function(p) p.FormaUhrady = eFormaUhrady.PlatobnaKarta And p.ZauctUhr)
         End If
 
 

@@ -184,7 +184,7 @@ Partial Public Class uPanelGridVe
                 Case Keys.E
                     ' Picks the export by FaSkl. Any value other than Sklady or Pelvino exports
                     ' nothing.
-                    If FaSkl = eFaSkl.Sklady Then
+                    If FaSkl = eFaSkl.SKL Then
                         ExportTXTD(6, True)
                     End If
                     If FaSkl = eFaSkl.Pelvino Then

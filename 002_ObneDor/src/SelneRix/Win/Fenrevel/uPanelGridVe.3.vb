@@ -75,7 +75,7 @@ Partial Public Class uPanelGridVe
         hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).DatumSplatnosti.IsNotEmpty, DirectCast(Faktura, ObneDor.EcoSun.Data.tDokladFS).DatumSplatnosti.ToString("yyyyMMdd"), "")     'datum splatnosti
         riadok &= EdiNastavDlzkuRight(hlv, 8, True, True)
         ' Cash gives "10"; every other payment method gives "42".
-        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).FormaUhrady = ObneDor.EcoSun.Data.eFormaUhrady.Hotovost, "10", "42")     'spsob zapaty
+        hlv = If(DirectCast(Faktura, ObneDor.EcoSun.Data.tDoklad).FormaUhrady = ObneDor.EcoSun.Data.eFormaUhrady.HOT, "10", "42")     'spsob zapaty
         riadok &= EdiNastavDlzkuRight(hlv, 3, True, True)
         hlv = ""        'transportation|bill of lading
         riadok &= EdiNastavDlzkuRight(hlv, 15, True, True)

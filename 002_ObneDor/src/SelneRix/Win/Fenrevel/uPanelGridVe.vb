@@ -272,7 +272,7 @@ Partial Public Class uPanelGridVe
                     ' Only the first matching condition in this chain applies. A delivery note
                     ' used on a collective invoice is judged by that rule alone, whatever its
                     ' credit-note or delivery state.
-                    If vDoklad.TypZbernehoDokladu = eTypZbernyDoklad.DL And vDoklad.ZbernaFa IsNot Nothing Then
+                    If vDoklad.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL And vDoklad.ZbernaFa IsNot Nothing Then
                         If ADE.Nastavenia.UzivatelOasis.PovolitOpravuZbernychDL Then
                             Info.Vystraha($"Dodací list by sa nemal opravovať, lebo je použitý na zbernej faktúre {DirectCast(vDoklad.ZbernaFa, tDokladFS).CisloFa}.")
                         Else
@@ -290,7 +290,7 @@ Partial Public Class uPanelGridVe
                     ElseIf DirectCast(vDoklad, tDokladFS).Rozvoz IsNot Nothing Then
                         'ako je doklad je priradeny za rozvozu, uzamkni polozky dokladu (ponuky a asory)
                         EDP.DisabledUiControls = DisabledUiControls.Polozky
-                    ElseIf vDoklad.TypZbernehoDokladu = eTypZbernyDoklad.FA And vDoklad.ZberneDl.Count <> 0 Then
+                    ElseIf vDoklad.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA And vDoklad.ZberneDl.Count <> 0 Then
                         Info.Vystraha($"Zberná faktúra je vytvorená z {vDoklad.ZberneDl.Count} DL. Opravou môžete spôsobiť nesúlad medzi položkami DL a FA.")
                     ElseIf DirectCast(vDoklad, tDokladFS).CisloDobropisu <> 0 Then
                         Info.Vystraha($"K dokladu bol vystavený dobropis číslo {DirectCast(vDoklad, tDokladFS).CisloDobropisu}. Oprava bude možná až po zrušení dobropisu.")
