@@ -201,15 +201,15 @@ Partial Class EditPol
 
 
     Private Function ZakazkaNaPolozkeVsetkychDokladov() As Boolean
-        Return CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.Zakazky AndAlso CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.ZakazkyNaPolozkachN = eZakazkyNaPolozkach.Vsetkych_dokladov
+        Return CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.Zakazky AndAlso CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.ZakazkyNaPolozkachN = eZakazkyNaPolozkach.naPolozkachVsetkychDokladov
     End Function
 
     Private Function ZakazkaNaPolozkeDoslychDokladov() As Boolean
-        Return CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.Zakazky AndAlso CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.ZakazkyNaPolozkachN = eZakazkyNaPolozkach.Dolesych_dokladov AndAlso (CType(ParentDoklad, tDokladFenrevelShop).Tpoh = eTpoh.Pohyb_budovy_z_isu OrElse CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 450)
+        Return CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.Zakazky AndAlso CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.ZakazkyNaPolozkachN = eZakazkyNaPolozkach.naPolozkachDoslychDokladovInakNaHlavickach AndAlso (CType(ParentDoklad, tDokladFenrevelShop).Tpoh = eTpoh.Pohyb_budovy_z_isu OrElse CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 450)
     End Function
 
     Private Function ZakazkaNaPolozkeVystavenychDokladov() As Boolean
-        Return CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.Zakazky AndAlso CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.ZakazkyNaPolozkachN = eZakazkyNaPolozkach.Vystavnych_dokladov AndAlso ((CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 200 OrElse CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 400) OrElse (AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Evtevo AndAlso CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 150))
+        Return CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.Zakazky AndAlso CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.ZakazkyNaPolozkachN = eZakazkyNaPolozkach.naPolozkachVystavenychDokladovInakNaHlavickach AndAlso ((CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 200 OrElse CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 400) OrElse (AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Evtevo AndAlso CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 150))
     End Function
 
 

@@ -149,7 +149,7 @@ Partial Public Class EditPol
             Exit Sub
         End If
 
-        Dim mySkladovePozicie As New GridSkladovePozicie(AplikaciaWinSelneRix, FindForm(), TryCast(EditPolozka, tPolFS))
+        Dim mySkladovePozicie As New GridSkladovePozicie(AplikaciaWinEcoSun, FindForm(), TryCast(EditPolozka, tPolFS))
         mySkladovePozicie.ShowDialogSun(Me)
     End Sub
 

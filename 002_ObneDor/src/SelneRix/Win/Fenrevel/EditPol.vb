@@ -37,7 +37,7 @@ Partial Public Class EditPol
         wfKarta = AplikaciaWin.VratOtvoreneOkno(Agenda)
 
         If wfKarta Is Nothing Then
-            AplikaciaWin.PridajOtvoreneOkno(Agenda, New GridKarta(AplikaciaWinSelneRix, pSklad, pVyhladat, ParentDoklad, lKeepDialogOpen, Hladanie1, Hladanie2, Hladanie3, Hladanie4, Hladanie5, pModifikator))
+            AplikaciaWin.PridajOtvoreneOkno(Agenda, New GridKarta(AplikaciaWinEcoSun, pSklad, pVyhladat, ParentDoklad, lKeepDialogOpen, Hladanie1, Hladanie2, Hladanie3, Hladanie4, Hladanie5, pModifikator))
             wfKarta = AplikaciaWin.VratOtvoreneOkno(Agenda)
         Else
             wfKarta.SetNewFenrevel(pSklad, pVyhladat, ParentDoklad, lKeepDialogOpen, Hladanie1, Hladanie2, Hladanie3, Hladanie4, Hladanie5, pModifikator)
