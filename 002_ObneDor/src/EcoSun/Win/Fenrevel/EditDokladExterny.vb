@@ -1105,9 +1105,9 @@ Partial Public Class EditDokladExterny
                     ' path. Only a new document with automatic application takes the silent path
                     ' below.
                     If uol = eUplatnenieOdberZlavy.Vybrat_pri_predani OrElse
-                        Me.EditMod = EditMod.Uprava AndAlso uol = eUplatnenieOdberZlavy.Uplatnit_automaticky Then
+                        Me.EditMod = EditMod.Uprava AndAlso uol = eUplatnenieOdberZlavy.Zlava_automaticky Then
                         UrobZlavuZakaznickaDokladovu()
-                    ElseIf uol = eUplatnenieOdberZlavy.Uplatnit_automaticky Then
+                    ElseIf uol = eUplatnenieOdberZlavy.Zlava_automaticky Then
                         oZlavyHelperWinOasis.DajOznam = False
                         oZlavyHelperWinOasis.UrobZlavuZakaznickaDokladovu(led)
                     End If
@@ -1239,9 +1239,9 @@ Partial Public Class EditDokladExterny
                                 PPO.Organizacia = led.Organizacia
                                 PPO.Mena = led.Mena
                                 If TypeOf led Is tDokladVE Then
-                                    PPO.Typ = tJednostrannyZapocet.eJednostrannyZapocetTyp.FA
+                                    PPO.Typ = tJednostrannyZapocet.eJednostrannyZapocetTyp.VystaveneFaktury
                                 Else
-                                    PPO.Typ = tJednostrannyZapocet.eJednostrannyZapocetTyp.DL
+                                    PPO.Typ = tJednostrannyZapocet.eJednostrannyZapocetTyp.DosleFaktury
                                 End If
                                 EDP.PomocnyObjekt = PPO
                                 Dim ELK As New EditJednostrannyZapocet(EDP)
