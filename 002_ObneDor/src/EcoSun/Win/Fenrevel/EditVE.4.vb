@@ -421,7 +421,7 @@ Partial Public Class EditVE
         If (Me.Save(SavedType.Ulozene)) = False Then Exit Sub
 
 
-        Me.uPanelGridVe.UrobRozvozy(Me.led, Me.AplikaciaWin, False)
+        uPanelGridVe.UrobRozvozy(Me.led, Me.AplikaciaWin, False)
     End Sub
 
     Private Sub BarButtonItemRozvozy_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemRozvozy.ItemClick

@@ -150,7 +150,7 @@ Partial Public Class EditVE
                             Info.Vystraha($"Pozor! Organizácia na faktúre {EditDokladVE.CisloFa} ({EditDokladVE.Organizacia.Nazov}) " & $"sa líši od dodacích listov: {vypisZoznamDLSInyhmOdberatelom}.")
                         End If
                     End If
-                ElseIf EditDokladVE.TypZbernehoDokladu = eTypZbernyDoklad.DodaciList Then
+                ElseIf EditDokladVE.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL Then
                     If EditDokladVE.ZbernaFa IsNot Nothing AndAlso EditDokladVE.ZbernaFa.Organizacia IsNot Nothing Then
                         If EditDokladVE.Organizacia.Oid <> EditDokladVE.ZbernaFa.Organizacia.Oid Then
                             Info.Vystraha($"Pozor! Organizácia na dodacom liste {EditDokladVE.Cislo} ({EditDokladVE.Organizacia.Nazov}) " & $"sa líši od faktúry {EditDokladVE.ZbernaFa.CisloFa} ({EditDokladVE.ZbernaFa.Organizacia.Nazov}).")

@@ -187,10 +187,10 @@ Namespace EcoSun.Win.Fenrevel
         'Triedenie
         Protected Overrides Sub OnColumnSorting(ByVal column As DevExpress.XtraGrid.Columns.GridColumn)
             If FaSkl = eFaSkl.NAskl Then
-                If column.FieldName = String.Format("{0}.{1}", NameOf(tDokladOVPFD.Organizacia), NameOf(tDokladOVPFD.Organizacia.Nazov)) Then
+                If column.FieldName = String.Format("{0}.{1}", NameOf(tDokladOVPFD.Organizacia), NameOf(tOrganizacia.Nazov)) Then
                     SetColumnSorting(column, NameOf(tDokladOVPFD.Datum))
 
-                ElseIf column.FieldName = String.Format("{0}.{1}", NameOf(tDokladOVPFD.Typ), NameOf(tDokladOVPFD.Typ.Kod)) Then
+                ElseIf column.FieldName = String.Format("{0}.{1}", NameOf(tDokladOVPFD.Typ), NameOf(tDokladTyp.Kod)) Then
                     SetColumnSorting(column, NameOf(tDokladOVPFD.CisloOBJ))
 
                 ElseIf column.FieldName = NameOf(tDokladOVPFD.Datum) Then
@@ -200,10 +200,10 @@ Namespace EcoSun.Win.Fenrevel
                     SetColumnSorting(column, NameOf(tDokladOVPFD.CisloOBJ))
                 End If
             Else
-                If column.FieldName = String.Format("{0}.{1}", NameOf(tDokladOVPFD.Organizacia), NameOf(tDokladOVPFD.Organizacia.Nazov)) Then
+                If column.FieldName = String.Format("{0}.{1}", NameOf(tDokladOVPFD.Organizacia), NameOf(tOrganizacia.Nazov)) Then
                     SetColumnSorting(column, NameOf(tDokladOVPFD.Datum))
 
-                ElseIf column.FieldName = String.Format("{0}.{1}", NameOf(tDokladOVPFD.Typ), NameOf(tDokladOVPFD.Typ.Kod)) Then
+                ElseIf column.FieldName = String.Format("{0}.{1}", NameOf(tDokladOVPFD.Typ), NameOf(tDokladTyp.Kod)) Then
                     SetColumnSorting(column, NameOf(tDokladOVPFD.CisloPF))
 
                 ElseIf column.FieldName = "Saldo.U" Then

@@ -128,7 +128,7 @@ Partial Public Class uPanelGridPe
                 Dim doklad = CType(EditDoklad, tDokladPE)
                 ' The button is shown for on-demand collected notes and for any document already
                 ' linked to a collective invoice.
-                If doklad.TypZbernehoDokladu = eTypZbernyDoklad.DL_zberne_Fa_OnDemand Or doklad.ZbernaFa IsNot Nothing Then
+                If doklad.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL Or doklad.ZbernaFa IsNot Nothing Then
                     BarButtonUkazZberFADL.Visibility = BarItemVisibility.Always
                 Else
                     BarButtonUkazZberFADL.Visibility = BarItemVisibility.Never
@@ -419,7 +419,7 @@ Partial Public Class uPanelGridPe
         If EDP.EditMod = Fw.Win.EditMod.Oprava AndAlso EDP.EditObject IsNot Nothing AndAlso TypeOf EDP.EditObject Is tDokladPE Then
             ' And evaluates both sides. The warning is shown only for an on-demand note that is
             ' already linked to a collective invoice.
-            If doklad.TypZbernehoDokladu = eTypZbernyDoklad.DL_zberne_Fa_OnDemand And doklad.ZbernaFa IsNot Nothing Then
+            If doklad.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL And doklad.ZbernaFa IsNot Nothing Then
                 If ADE.Nastavenia.UzivatelOasis.PovolitOpravuZbernychDL Then
                     Info.Vystraha($"Dodací list by sa nemal opravovať, lebo je použitý na zbernej faktúre {doklad.ZbernaFa.CisloFa.ToString}.")
                 Else
@@ -437,7 +437,7 @@ Partial Public Class uPanelGridPe
                 Info.Zakaz($"Dodací list nie je možné opravovať, lebo je pridelený do rozvozu z dňa {doklad.Rozvoz.DatumRozvoz.ToShortDateString}.")
                 EDP.EditMod = Fw.Win.EditMod.Prechod
             ElseIf doklad.ZberneDl?.Count <> 0 AndAlso
-                doklad.TypZbernehoDokladu = eTypZbernyDoklad.FA_zberna_z_DLcok Then
+                doklad.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA Then
                 Info.Vystraha($"Zberná faktúra je vytvorená z {doklad.ZberneDl.Count} DL. Opravou môžete spôsobiť nesúlad medzi položkami DL a FA.")
             ElseIf doklad.CisloDobropisu <> 0L Then
                 Info.Vystraha($"K dokladu bol vystavený dobropis číslo {doklad.CisloDobropisu}. Oprava bude možná až po zrušení dobropisu.")
