@@ -183,8 +183,8 @@ Partial Public Class EditVE
 
         ' For a copy, the report date and the KV date start equal to the tax date.
         If NovyCopy Then
-            CType(EditObject, tDokladPEVE).DatumVykaz = EditObject.DatumDanPln
-            CType(EditObject, tDokladPEVE).DatumKV = EditObject.DatumDanPln
+            CType(EditObject, tDokladPEVE).DatumVykaz = EditDokladVE.DatumDanPln
+            CType(EditObject, tDokladPEVE).DatumKV = EditDokladVE.DatumDanPln
         End If
 
         ' These delegates let the document call back into the form to generate PDFs and to ask the

@@ -271,7 +271,7 @@ Partial Public Class EditVE
             ' DL and the DL field FV.
             LayoutControlItemCisloDL.Text = "FV"
             LayoutControlItemCisloFA.Text = "DL"
-            NastavPoliaPreDLaFA(Not EditObject.FA)
+            NastavPoliaPreDLaFA(Not EditDokladVE.FA)
         End If
 
         Dim sk = DevExpress.Skins.TabSkins.GetSkin(DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveLookAndFeel)
@@ -338,14 +338,14 @@ Partial Public Class EditVE
 
     Private Sub NastavValue_Vystrahu()
         If ADE.SpolocneAppDataEcoSun.Rallevik Then
-            If EditObject.Typ IsNot Nothing Then
-                If EditObject.Typ.TypPohybu.Kod <> 215 And EditObject.Typ.TypPohybu.Kod <> 216 Then
+            If EditDokladVE.Typ IsNot Nothing Then
+                If EditDokladVE.Typ.TypPohybu.Kod <> 215 And EditDokladVE.Typ.TypPohybu.Kod <> 216 Then
                 End If
             End If
-            If Fw.Base.ExtensionsString.IsEmpty(EditObject.IntrastatObdobie) Then
+            If Fw.Base.ExtensionsString.IsEmpty(EditDokladVE.IntrastatObdobie) Then
                 ' Only an empty Intrastat period is filled, as month/year without a leading zero,
                 ' e.g. a date in March 2024 gives "3/2024".
-                BTextEditIntrastatObdobie.EditValue = EditObject.Datum.Month.ToString & "/" & EditObject.Datum.Year.ToString
+                BTextEditIntrastatObdobie.EditValue = EditDokladVE.Datum.Month.ToString & "/" & EditDokladVE.Datum.Year.ToString
             End If
 
         End If
