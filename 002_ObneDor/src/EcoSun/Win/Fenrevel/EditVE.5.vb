@@ -228,7 +228,7 @@ Partial Public Class EditVE
             If lSomFA Then
                 ' Movement type 204 marks a daily closing rather than an issued invoice.
                 If led.Typ?.TypPohybu.Kod = 204 Then
-                    BarStaticItemNadpis.Caption = "Denná uzávierka " & led.Cislo.ToString
+                    BarStaticItemNadpis.Caption = "Denná uzávierka " & EditDokladVE.Cislo.ToString
                 Else
                     BarStaticItemNadpis.Caption = "Faktúra vystavená " & BTextEditCisloFA.EditValue.ToString
                 End If

@@ -483,7 +483,7 @@ Namespace EcoSun.Win.Fenrevel
 			If EditDoklad.Tpoh = eTpoh.PrijemnaFaktura Then
 				Dim oEditPE As EditPE = TryCast(Me.ParentForm, EditPE)
 				If oEditPE IsNot Nothing Then
-					Dim oEtikety As New GridEtikety(oAplikaciaWin, oEditPE.EDP.PanelGrid)
+					Dim oEtikety As New GridEtikety(oAplikaciaWin, oEditPE.EditParametre.PanelGrid)
 					oEtikety.ShowDialog()
 					oEtikety.Dispose()
 				End If
@@ -495,7 +495,7 @@ Namespace EcoSun.Win.Fenrevel
 				' For product take-offs, the parent EditOVPFD form's grid is used first. This
 				' panel is the fallback, used only when the focused row is found as a tPolOPF.
 				If oEditOVPFD IsNot Nothing Then
-					Dim oEtikety As New GridEtikety(oAplikaciaWin, oEditOVPFD.EDP.PanelGrid)
+					Dim oEtikety As New GridEtikety(oAplikaciaWin, oEditOVPFD.EditParametre.PanelGrid)
 					oEtikety.ShowDialog()
 					oEtikety.Dispose()
 				ElseIf polozkaOPF IsNot Nothing Then
