@@ -305,7 +305,7 @@ Partial Public Class EditPE
 
         ' Only linked orders of type tDokladOVPFD get their state changed. Other order types are
         ' skipped.
-        If AplikaciaData.SpolocneAppDataEcoSun.Pelmevex AndAlso EditDokladPE.VybavovalObj Then
+        If CType(AplikaciaData, AplikaciaDataEcosun).SpolocneAppDataEcoSun.Pelmevex AndAlso EditDokladPE.VybavovalObj Then
             For Each lOPF As tDokladOPF2FS In EditDokladPE.Objednavky
                 If TypeOf lOPF.Objednavka Is tDokladOVPFD Then
                     CType(lOPF.Objednavka, tDokladOVPFD).zmenStavObjPelmevex(True)
@@ -335,7 +335,7 @@ Partial Public Class EditPE
 
     Private Sub NastavValue_Vystrahu()
 
-        If AplikaciaData.SpolocneAppDataEcoSun.Rallevik Then
+        If CType(AplikaciaData, AplikaciaDataEcosun).SpolocneAppDataEcoSun.Rallevik Then
             If EditDokladFS.Typ IsNot Nothing Then
                 If Not EditDokladFS.Typ.TypPohybu.Kod = 115 And Not EditDokladFS.Typ.TypPohybu.Kod = 116 Then
                 End If

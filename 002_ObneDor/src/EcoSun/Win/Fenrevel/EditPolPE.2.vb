@@ -100,7 +100,7 @@ Partial Public Class EditPolPE
             ' If the grid does not sit on an EditPE form, nothing is printed.
             Dim EditPEForm As EditPE = TryCast(DirectCast(EDP.PanelGrid, System.Windows.Forms.ContainerControl).ParentForm, EditPE)
             If EditPEForm IsNot Nothing Then
-                Dim GridEtikety As New GridEtikety(AplikaciaWin, EditPEForm.EDP.PanelGrid)
+                Dim GridEtikety As New GridEtikety(AplikaciaWin, EditPEForm.EditParametre.PanelGrid)
                 GridEtikety.ShowDialog()
             End If
         End If

@@ -1,6 +1,7 @@
 Imports ObneDor.Fw.Win
 Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Data
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 Namespace SelneRix.Win.Fenrevel
 
 Public Class EditPolPDFD

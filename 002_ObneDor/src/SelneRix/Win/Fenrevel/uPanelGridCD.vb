@@ -2,6 +2,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.SelneRix.Win
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
+Imports Konstanty = ObneDor.EcoSun.Data.Konstanty
 Namespace SelneRix.Win.Fenrevel
 ''' <summary>
 ''' Panel pre cestovne prikazy na uhradu - Zalohy
