@@ -172,7 +172,7 @@ Public Class uPanelGridPDFD
             Select Case e.KeyCode
                 Case Keys.F6 'shift+F6
                     If BarButtonItemSaldo.Enabled Then
-                        urobUhraduSaldo(eAkeSaldo.evytvor)
+                        urobUhraduSaldo(eAkeSaldo.Saldo)
                     End If
             End Select
 
@@ -181,7 +181,7 @@ Public Class uPanelGridPDFD
             Select Case e.KeyCode
                 Case Keys.F6
                     If BarButtonItemSaldo.Enabled Then
-                        urobUhraduSaldo(eAkeSaldo.euhrad)
+                        urobUhraduSaldo(eAkeSaldo.Úhrada)
                     End If
                 Case Keys.P
                     ' With no focused row the partner argument is Nothing.
@@ -281,11 +281,11 @@ Public Class uPanelGridPDFD
     End Sub
 
     Private Sub BarButtonItemUhrada_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemUhrada.ItemClick
-        urobUhraduSaldo(eAkeSaldo.euhrad)
+        urobUhraduSaldo(eAkeSaldo.Úhrada)
     End Sub
 
     Private Sub BarButtonItemSaldo_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemSaldo.ItemClick
-        urobUhraduSaldo(eAkeSaldo.evytvor)
+        urobUhraduSaldo(eAkeSaldo.Saldo)
     End Sub
 
     Private Sub BarButtonItemPartner_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemPartner.ItemClick

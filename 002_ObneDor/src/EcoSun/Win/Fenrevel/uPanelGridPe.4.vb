@@ -61,10 +61,10 @@ Namespace EcoSun.Win.Fenrevel
         End Sub
 
         Private Sub BarButtonItemUhrada_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemUhrada.ItemClick
-            urobUhraduSaldo(eAkeSaldo.Doplatil)
+            urobUhraduSaldo(eAkeSaldo.Úhrada)
         End Sub
         Private Sub BarButtonItemSaldo_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemSaldo.ItemClick
-            urobUhraduSaldo(eAkeSaldo.Priplatit)
+            urobUhraduSaldo(eAkeSaldo.Saldo)
         End Sub
 
         Private Sub BarButtonPredkontDokladu_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonPredkontDokladu.ItemClick
