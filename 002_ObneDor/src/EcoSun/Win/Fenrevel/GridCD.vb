@@ -47,7 +47,7 @@ Public Class GridCD
 
         ' A Nothing result means no document-type restriction, so only a non-Nothing value is
         ' combined below.
-        Dim lCriteria2 = lUzivatelOasis.DajCriteriaPrePovoleneTypyDokladu(eTpoh.pvCenovyDopyt, "Typ.Oid")
+        Dim lCriteria2 = lUzivatelOasis.DajCriteriaPrePovoleneTypyDokladu(eTpoh.CD, "Typ.Oid")
 
         If lCriteria2 IsNot Nothing Then
             ' CriteriaOperator.And skips Nothing operands, so with no HS filter the result is
@@ -77,7 +77,7 @@ Public Class GridCD
             PanelGrid.DC_Postfix = "CD"
             PanelGrid.ZakazEdit = True
 
-            PanelGrid.TpohPanelu = eTpoh.pvCenovyDopyt
+            PanelGrid.TpohPanelu = eTpoh.CD
             PanelGrid.InitAsChildPanel(Me.UPanelGridVE, "Polozky", GetType(EditPolPE), Me.AplikaciaWin, False, False)
             PanelGrid.SchovajToolbar(False)
 

@@ -59,7 +59,7 @@ Public Class GridCP
 
             ' A Nothing result means no type restriction. CriteriaOperator.And skips Nothing
             ' operands, so any combination of these filters stays valid.
-            Dim KriteriumTypDokladov As CriteriaOperator = .DajCriteriaPrePovoleneTypyDokladu(eTpoh.PonukaOdberatelovi, NameOf(tDokladCP.Typ) + ".Oid")
+            Dim KriteriumTypDokladov As CriteriaOperator = .DajCriteriaPrePovoleneTypyDokladu(eTpoh.CP, NameOf(tDokladCP.Typ) + ".Oid")
 
             If KriteriumTypDokladov IsNot Nothing Then HS = CriteriaOperator.And(HS, KriteriumTypDokladov)
 
@@ -108,7 +108,7 @@ Public Class GridCP
 
             uPanelGridPol.ZakazEdit = True
 
-            uPanelGridPol.TpohPanelu = eTpoh.PonukaOdberatelovi
+            uPanelGridPol.TpohPanelu = eTpoh.CP
             ' The items grid is read-only and follows the Polozky collection of the selected
             ' offer.
             uPanelGridPol.InitAsChildPanel(UPanelGridVE, "Polozky", GetType(EditPolVE), AplikaciaWin, False, False)

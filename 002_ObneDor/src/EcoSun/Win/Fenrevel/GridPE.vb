@@ -62,7 +62,7 @@ Public Class GridPE
         End If
 
         ' A Nothing result means no restriction on document types for PENk, so nothing is added.
-        Dim CriteriaTypPohybu As CriteriaOperator = OUzivatel.DajCriteriaPrePovoleneTypyDokladu(eTpoh.PENk, "Typ.Oid")
+        Dim CriteriaTypPohybu As CriteriaOperator = OUzivatel.DajCriteriaPrePovoleneTypyDokladu(eTpoh.PE, "Typ.Oid")
         If Not CriteriaTypPohybu Is Nothing Then
             hs = CriteriaOperator.And(hs, CriteriaTypPohybu)
         End If
@@ -96,7 +96,7 @@ Public Class GridPE
                 UPanelGridPol.DC_Postfix = "PEFA"
             End If
             UPanelGridPol.ZakazEdit = True
-            UPanelGridPol.TpohPanelu = eTpoh.PENk
+            UPanelGridPol.TpohPanelu = eTpoh.PE
             UPanelGridPol.InitAsChildPanel(UPanelGridPe, "Polozky", GetType(EditPolPE), AplikaciaWin, False, False)
 
             If (AplikaciaData.SpolocneAppData.Rallevik = False) Then

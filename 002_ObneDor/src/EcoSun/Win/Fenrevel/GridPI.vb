@@ -56,7 +56,7 @@ Public Class GridPI
             End If
         End If
 
-        Dim lFilterTyp = lUz.DajCriteriaPrePovoleneTypyDokladu(eTpoh.PrijemInyZJe, "Typ.Oid")
+        Dim lFilterTyp = lUz.DajCriteriaPrePovoleneTypyDokladu(eTpoh.PI, "Typ.Oid")
         ' CriteriaOperator.And drops a Nothing operand, so a still-empty filter becomes just the
         ' type filter.
         If lFilterTyp IsNot Nothing Then lFilterVV = CriteriaOperator.And(lFilterVV, lFilterTyp)

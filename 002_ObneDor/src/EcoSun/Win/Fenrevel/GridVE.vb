@@ -71,7 +71,7 @@ Namespace EcoSun.Win.Fenrevel
                 ' Also restrict to the document types this user may see for eTpoh.VF.
                 ' CriteriaOperator.And drops Nothing operands, so either filter may be missing on
                 ' its own.
-                Dim OlahkujDalej As CriteriaOperator = NastUzivatelOasis.DajCriteriaPrePovoleneTypyDokladu(eTpoh.VF, "Typ.Oid")
+                Dim OlahkujDalej As CriteriaOperator = NastUzivatelOasis.DajCriteriaPrePovoleneTypyDokladu(eTpoh.VE, "Typ.Oid")
                 If OlahkujDalej IsNot Nothing Then
                     CriteriaOlahkuj = CriteriaOperator.And(CriteriaOlahkuj, OlahkujDalej)
                 End If
@@ -143,7 +143,7 @@ Namespace EcoSun.Win.Fenrevel
                 End If
 
                 polvyicka.ZakazEdit = True
-                polvyicka.TpohPanelu = eTpoh.VF
+                polvyicka.TpohPanelu = eTpoh.VE
                 polvyicka.InitAsChildPanel(UPanelGridVe, "Polozky", GetType(EditPolVE), Me.AplikaciaWin, False, False)
                 polvyicka.SchovajToolbar(False)
 

@@ -45,7 +45,7 @@ Public Class GridVI
             End If
 
         End If
-        Dim lFiltrTypuDokl = nas.DajCriteriaPrePovoleneTypyDokladu(eTpoh.Výdajka, "Typ.Oid")
+        Dim lFiltrTypuDokl = nas.DajCriteriaPrePovoleneTypyDokladu(eTpoh.VI, "Typ.Oid")
         ' CriteriaOperator.And skips a Nothing operand, so with no HS filter only the type filter
         ' remains. If both are Nothing, the collection is unfiltered.
         If lFiltrTypuDokl IsNot Nothing Then lFiltr = DevExpress.Data.Filtering.CriteriaOperator.And(lFiltr, lFiltrTypuDokl)
