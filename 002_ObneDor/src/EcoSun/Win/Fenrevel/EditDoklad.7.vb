@@ -238,7 +238,7 @@ Partial Public Class EditDoklad
         If EditDokladFS IsNot Nothing AndAlso puPanelGridObjednavky IsNot Nothing Then
             Dim FilterString As String = String.Empty
             ' When TpohVydaj is set the dialog lists issue orders, otherwise receipt orders.
-            Dim Tpoh = If(DirectCast(EditDokladFS, tDokladFenrevelShop).TpohVydaj, eTpoh.Vydajka, eTpoh.Prijemka)
+            Dim Tpoh = If(DirectCast(EditDokladFS, tDokladFenrevelShop).TpohVydaj, eTpoh.VE, eTpoh.PE)
             Dim FilterCriteria As DevExpress.Data.Filtering.CriteriaOperator = Nothing
             uPanelGridObjednavkyFS.CriteriaOrganizacia(FilterString, FilterCriteria, EditDokladFS)
             Dim form As New GridVyberObjadnavok(Tpoh, EditDokladFS.Uow,

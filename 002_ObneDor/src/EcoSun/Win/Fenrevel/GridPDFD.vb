@@ -59,7 +59,7 @@ Public Class GridPDFD
             p.NovyDisabled = True
             p.VymazDisabled = True
             p.NechcemNovyDvojklik = True
-            p.TpohPanelu = eTpoh.PuPDFDpol
+            p.TpohPanelu = eTpoh.PDFD
             ' Items are view-only here: editing, new, change, delete and double-click new are all
             ' turned off first.
             p.InitAsChildPanel(UPanelGridPe, "PolozkyPDF", GetType(EditPolOVPFD), AplikaciaWin, False, False)

@@ -82,7 +82,7 @@ Public Class uPanelGridObjednavkyFS
     Protected Sub PonukniRezervaciePoPrenose(pred As Dictionary(Of tPolFS, String))
         Dim doklad = Me.ParentDokladFS
         ' Reservations are offered only on receipts that have a partner.
-        If pred Is Nothing OrElse doklad.Tpoh <> eTpoh.PrijemkaFS OrElse doklad.Organizacia Is Nothing Then Return
+        If pred Is Nothing OrElse doklad.Tpoh <> eTpoh.PE OrElse doklad.Organizacia Is Nothing Then Return
         If Not NakupySluzba.Zapnute(doklad.Uow) Then Return
 
         For Each pol In doklad.Polozky.OfType(Of tPolFS).
@@ -141,11 +141,11 @@ Public Class uPanelGridObjednavkyFS
         If CType(Me.ParentDokladFS, tDokladFenrevelShop).TpohVydaj Then
             'Vydaj 
             lTyp = GetType(tDokladOVPFD)
-            lTpoh = eTpoh.OBJ_vydajkaFS
+            lTpoh = eTpoh.OV_PFD
         Else
             'Prijem
             lTyp = GetType(tDokladODPFV)
-            lTpoh = eTpoh.OBJ_prijemkaFS
+            lTpoh = eTpoh.OD_PFV
         End If
 
         ' The state is captured before the dialog so that only rows changed by this selection are
@@ -594,7 +594,7 @@ Public Class uPanelGridObjednavkyFS
             ' mapped to False, because True takes all items anyway.
             If (Not .PovolitZaporNaSklade Or .ObjDoOkamzitehoStavu) AndAlso .PriVybaveniObjVyraditPolSNulovymMnozstvom Then
                 For Each objektObj In vybrobj.Select(Function(v) v.Key)
-                    If CType(objektObj, tDokladFenrevelShop).Tpoh = eTpoh.OBJ_vydajkaFS Then
+                    If CType(objektObj, tDokladFenrevelShop).Tpoh = eTpoh.OV_PFD Then
                         'Vyhodenie priznaku polozku, kde mozne dodat je 0
                         For Each polObj In CType(objektObj, tDokladOPF).Polozky.Cast(Of tPolOPF).Where(Function(p) p.MozneDodat = 0)
                             polObj.VyberTemp = False
@@ -712,7 +712,7 @@ Public Class uPanelGridObjednavkyFS
                 ' Under Syreza, receipts warn about other orders that the stock will no longer
                 ' cover.
                 If oAplikaciaData.SpolocneAppData.Syreza Then
-                    If CType(Me.ParentDokladFS, tDokladFenrevelShop).Tpoh = eTpoh.PrijemkaFS Then
+                    If CType(Me.ParentDokladFS, tDokladFenrevelShop).Tpoh = eTpoh.PE Then
                         'Standard = kontrola ci sa pri napojeni OBJ nestane, ze pri dalsom napojeni sa vyberu 
                         'riadky s dublujucim materialom. Napr. napoja sa prijmky z dvoch prijmovych miest 
                         'na rozne objednavky. Vzhladom na to, ze 

@@ -40,10 +40,10 @@ Public Class uPanelGridNapojeneDLFS
         Dim lTpoh As eTpoh
         If TypeOf ParentDokladFS Is tDokladVE Then
             lTp = GetType(tDokladVE)
-            lTpoh = eTpoh.Vydajka
+            lTpoh = eTpoh.VE
         ElseIf TypeOf ParentDokladFS Is tDokladPE Then
             lTp = GetType(tDokladPE)
-            lTpoh = eTpoh.Prijemka
+            lTpoh = eTpoh.PE
         End If
         Dim lText = " "
         ' Only delivery notes not yet linked to any collective invoice and whose FA flag is False
