@@ -59,12 +59,12 @@ Public Class GridVyberDodacichListov
 
         ' For any other type the postfix and TpohPanelu stay unset.
         Select Case lTyp
-            Case eTpoh.VyberDodacichListov
+            Case eTpoh.VE
                 UPanelGridPolDodacieListy.DC_Postfix = "VE"
-                UPanelGridPolDodacieListy.TpohPanelu = eTpoh.VyberDodacichListov
-            Case eTpoh.VyberPrijmovychDL
+                UPanelGridPolDodacieListy.TpohPanelu = eTpoh.VE
+            Case eTpoh.PE
                 UPanelGridPolDodacieListy.DC_Postfix = "PE"
-                UPanelGridPolDodacieListy.TpohPanelu = eTpoh.VyberPrijmovychDL
+                UPanelGridPolDodacieListy.TpohPanelu = eTpoh.PE
         End Select
     End Sub
     Private Sub GridVyberDodacichListov_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -78,14 +78,14 @@ Public Class GridVyberDodacichListov
         ' Only the two delivery-note types get a data source; any other type leaves the grid
         ' without one.
         Select Case lTyp
-            Case eTpoh.VyberDodacichListov
+            Case eTpoh.VE
 
                 UrobNadpisRot(Me.Text, True)
 
                 lDataSource = New XPServerCollectionSourceSun(lUow, GetType(tDokladVE), lCriteria, False)
 
                 UPanelGridDodacieListy.InitAsParent(lDataSource, GetType(EditVE), AplikaciaWin, False, False)
-            Case eTpoh.VyberPrijmovychDL
+            Case eTpoh.PE
                 UrobNadpisRot(Me.Text, True)
                 lDataSource = New XPServerCollectionSourceSun(lUow, GetType(tDokladPE), lCriteria, False) '30.1.2009
                 UPanelGridDodacieListy.InitAsParent(lDataSource, GetType(EditPE), AplikaciaWin, False, False)
