@@ -183,7 +183,7 @@ Partial Public Class uPanelGridPol
         Dim lAgendaPanelTohoDokladu As String = ""
         ' When the panel has no type of its own (Empty) and a document is present, the document's
         ' Tpoh decides the agenda. Otherwise the panel's TpohPanelu is used.
-        Select Case If(Me.TpohPanelu = eTpoh.Empty AndAlso lDoclad IsNot Nothing, lDoclad.Tpoh, Me.TpohPanelu)
+        Select Case If(Me.TpohPanelu = eTpoh.ALL AndAlso lDoclad IsNot Nothing, lDoclad.Tpoh, Me.TpohPanelu)
             Case eTpoh.OBJV : lAgendaPanelTohoDokladu = "OasisPolPFV_OBJD"
             Case eTpoh.OBJD : lAgendaPanelTohoDokladu = "OasisPolPFD_OBJV"
             Case eTpoh.FS_Vydajka : lAgendaPanelTohoDokladu = "OasisPolVE"
