@@ -186,10 +186,10 @@ Partial Public Class uPanelGridPol
         Select Case If(Me.TpohPanelu = eTpoh.ALL AndAlso lDoclad IsNot Nothing, lDoclad.Tpoh, Me.TpohPanelu)
             Case eTpoh.OBJV : lAgendaPanelTohoDokladu = "OasisPolPFV_OBJD"
             Case eTpoh.OBJD : lAgendaPanelTohoDokladu = "OasisPolPFD_OBJV"
-            Case eTpoh.FS_Vydajka : lAgendaPanelTohoDokladu = "OasisPolVE"
-            Case eTpoh.FS_Prijemka : lAgendaPanelTohoDokladu = "OasisPolPE"
-            Case eTpoh.VY_Vydaj_interny : lAgendaPanelTohoDokladu = "OasisPolVI"
-            Case eTpoh.PR_Prijem_interny : lAgendaPanelTohoDokladu = "OasisPolPI"
+            Case eTpoh.VE : lAgendaPanelTohoDokladu = "OasisPolVE"
+            Case eTpoh.PE : lAgendaPanelTohoDokladu = "OasisPolPE"
+            Case eTpoh.VI : lAgendaPanelTohoDokladu = "OasisPolVI"
+            Case eTpoh.PI : lAgendaPanelTohoDokladu = "OasisPolPI"
 
 
         End Select
