@@ -140,10 +140,10 @@ Namespace EcoSun.Win.Fenrevel
             If ParentDokladVI.Typ?.TypPohybu.Kod <> 255 Then Return
             If DirectCast(ParentDokladVI, Data.tDokladPIVI).Protisklad Is Nothing Then Exit Sub
             ' The card is looked up in the counter-warehouse, not in the line's own warehouse.
-            Dim karta = EditUnitOfWork.Query(Of Data.tKarta).FirstOrDefault(Function(k) k.Sklad = DirectCast(ParentDokladVI, Data.tDokladPIVI).Protisklad And k.Katalog = EditPolozka.Katalog)
+            Dim karta = EditUnitOfWork.Query(Of Data.tKarta).FirstOrDefault(Function(k) k.Sklad Is DirectCast(ParentDokladVI, Data.tDokladPIVI).Protisklad And k.Katalog Is EditPolozka.Katalog)
 
             If karta Is Nothing Then Return
-            Dim stavy = EditUnitOfWork.Query(Of Data.tKartaStavPripad).Where(Function(s) s.Karta = karta And s.Pripad = CType(ParentDokladVI, Data.tDokladVI).Zakazka)
+            Dim stavy = EditUnitOfWork.Query(Of Data.tKartaStavPripad).Where(Function(s) s.Karta Is karta And s.Pripad Is CType(ParentDokladVI, Data.tDokladVI).Zakazka)
 
 
             ' No stock record on the job gives 0.

@@ -73,7 +73,7 @@ Public Class GridODPFV
                 vyberHSCriteria = CriteriaOperator.Parse(String.Format("{0}=? or isnull({1})", "HS", "HS"), AplikaciaData.Nastavenia.Uzivatel.HS.Oid)
             End If
         End If
-        Dim vyberCisloradyCrit As CriteriaOperator = uzivatelNastaveniaOASIS.DajCriteriaPrePovoleneTypyDokladu(eTpoh.OdberatelskeFaktury, "Typ.Oid")
+        Dim vyberCisloradyCrit As CriteriaOperator = uzivatelNastaveniaOASIS.DajCriteriaPrePovoleneTypyDokladu(eTpoh.OD_PFV, "Typ.Oid")
         ' CriteriaOperator.And skips Nothing operands, so either filter may be missing; with both
         ' missing, only CriteriaFaDl applies.
         If Not vyberCisloradyCrit Is Nothing Then vyberHSCriteria = CriteriaOperator.And(vyberHSCriteria, vyberCisloradyCrit)
@@ -86,7 +86,7 @@ Public Class GridODPFV
         UPanelGridVE.RokVisible = False
         With UPanelGridVE
             .FaSkl = Me.FaSkl
-            If FaSkl = eFaSkl.Skladu Then
+            If FaSkl = eFaSkl.SKL Then
                 .DC_Postfix = "OD"
             Else
                 .DC_Postfix = "ODPFV"
@@ -110,7 +110,7 @@ Public Class GridODPFV
             ' For Jaldebex, the items grid uses its own postfix instead of OD.
             If AplikaciaData.SpolocneAppData.Jaldebex Then uPGPol.DC_Postfix = "OD_Jaldebex"
             uPGPol.ZakazEdit = True
-            uPGPol.TpohPanelu = eTpoh.OdberatelskeFaktury
+            uPGPol.TpohPanelu = eTpoh.OD_PFV
             uPGPol.InitAsChildPanel(UPanelGridVE, "Polozky", GetType(EditPolVE), AplikaciaWin, False, False)
 
 
