@@ -121,21 +121,21 @@ Partial Class EditPol
                 ' setting with no matching case leaves the price unchanged.
                 If EditPolozka.CenaBezDph = 0 OrElse BeziZmenaKarty Then
                     Select Case AplikaciaDataEcoSun.Nastavenia.GlobalOasis.ZapozicneDenZaCenu
-                        Case eAkaCenaTyp.Cena1
+                        Case eAkaCenaTyp.Cena_1
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph1
-                        Case eAkaCenaTyp.Cena2
+                        Case eAkaCenaTyp.Cena_2
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph2
-                        Case eAkaCenaTyp.Cena3
+                        Case eAkaCenaTyp.Cena_3
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph3
-                        Case eAkaCenaTyp.Cena4
+                        Case eAkaCenaTyp.Cena_4
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph4
-                        Case eAkaCenaTyp.Cena5
+                        Case eAkaCenaTyp.Cena_5
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph5
-                        Case eAkaCenaTyp.Cena6
+                        Case eAkaCenaTyp.Cena_6
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph6
-                        Case eAkaCenaTyp.Cena7
+                        Case eAkaCenaTyp.Cena_7
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph7
-                        Case eAkaCenaTyp.Cena8
+                        Case eAkaCenaTyp.Cena_8
                             EditPolozka.CenaBezDph = EditPolozka.Katalog.CenaBezDph8
                     End Select
                 End If
@@ -201,15 +201,15 @@ Partial Class EditPol
 
 
     Private Function ZakazkaNaPolozkeVsetkychDokladov() As Boolean
-        Return CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.Zakazky AndAlso CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.ZakazkyNaPolozkachN = eZakazkyNaPolozkach.Vsetkych_dokladov
+        Return CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.Zakazky AndAlso CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.ZakazkyNaPolozkachN = eZakazkyNaPolozkach.naPolozkachVsetkychDokladov
     End Function
 
     Private Function ZakazkaNaPolozkeDoslychDokladov() As Boolean
-        Return CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.Zakazky AndAlso CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.ZakazkyNaPolozkachN = eZakazkyNaPolozkach.Dolesych_dokladov AndAlso (CType(ParentDoklad, tDokladFenrevelShop).Tpoh = eTpoh.Pohyb_budovy_z_isu OrElse CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 450)
+        Return CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.Zakazky AndAlso CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.ZakazkyNaPolozkachN = eZakazkyNaPolozkach.naPolozkachDoslychDokladovInakNaHlavickach AndAlso (CType(ParentDoklad, tDokladFenrevelShop).Tpoh = eTpoh.Pohyb_budovy_z_isu OrElse CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 450)
     End Function
 
     Private Function ZakazkaNaPolozkeVystavenychDokladov() As Boolean
-        Return CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.Zakazky AndAlso CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.ZakazkyNaPolozkachN = eZakazkyNaPolozkach.Vystavnych_dokladov AndAlso ((CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 200 OrElse CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 400) OrElse (AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Evtevo AndAlso CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 150))
+        Return CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.Zakazky AndAlso CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.ZakazkyNaPolozkachN = eZakazkyNaPolozkach.naPolozkachVystavenychDokladovInakNaHlavickach AndAlso ((CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 200 OrElse CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 400) OrElse (AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Evtevo AndAlso CType(ParentDoklad, tDokladFenrevelShop).Tpoh = 150))
     End Function
 
 

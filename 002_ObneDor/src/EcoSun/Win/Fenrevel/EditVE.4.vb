@@ -183,8 +183,8 @@ Partial Public Class EditVE
 
         ' For a copy, the report date and the KV date start equal to the tax date.
         If NovyCopy Then
-            CType(EditObject, tDokladPEVE).DatumVykaz = EditObject.DatumDanPln
-            CType(EditObject, tDokladPEVE).DatumKV = EditObject.DatumDanPln
+            CType(EditObject, tDokladPEVE).DatumVykaz = EditDokladVE.DatumDanPln
+            CType(EditObject, tDokladPEVE).DatumKV = EditDokladVE.DatumDanPln
         End If
 
         ' These delegates let the document call back into the form to generate PDFs and to ask the
@@ -276,7 +276,7 @@ Partial Public Class EditVE
         If Me.EDP.EditMod = EditMod.Edit Then 'SSC4272 - ak je uz vytvoreny tPokPol zauctovany so spesl. formou @poklad back office tPolDoklad@ 
             ' Once any payment made by terminal is posted, the accounting-date editor is disabled.
             ' This applies only in edit mode; a new document keeps it enabled.
-            Me.BDateEditDatUctPln.Enabled = Not EditDokladVE.Uhrady.Any(Function(p) p.FormaUhrady = eFormaUhrady.Terminal And p.ZauctUhr)
+            Me.BDateEditDatUctPln.Enabled = Not EditDokladVE.Uhrady.Any(Function(p) p.FormaUhrady = eFormaUhrady.PlatobnaKarta And p.ZauctUhr)
         End If
 
 
@@ -421,7 +421,7 @@ Partial Public Class EditVE
         If (Me.Save(SavedType.Ulozene)) = False Then Exit Sub
 
 
-        Me.uPanelGridVe.UrobRozvozy(Me.led, Me.AplikaciaWin, False)
+        uPanelGridVe.UrobRozvozy(Me.led, Me.AplikaciaWin, False)
     End Sub
 
     Private Sub BarButtonItemRozvozy_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemRozvozy.ItemClick

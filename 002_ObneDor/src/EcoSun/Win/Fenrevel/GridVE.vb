@@ -71,7 +71,7 @@ Namespace EcoSun.Win.Fenrevel
                 ' Also restrict to the document types this user may see for eTpoh.VF.
                 ' CriteriaOperator.And drops Nothing operands, so either filter may be missing on
                 ' its own.
-                Dim OlahkujDalej As CriteriaOperator = NastUzivatelOasis.DajCriteriaPrePovoleneTypyDokladu(eTpoh.VF, "Typ.Oid")
+                Dim OlahkujDalej As CriteriaOperator = NastUzivatelOasis.DajCriteriaPrePovoleneTypyDokladu(eTpoh.VE, "Typ.Oid")
                 If OlahkujDalej IsNot Nothing Then
                     CriteriaOlahkuj = CriteriaOperator.And(CriteriaOlahkuj, OlahkujDalej)
                 End If
@@ -135,7 +135,7 @@ Namespace EcoSun.Win.Fenrevel
 
                 ' Saved column layouts are keyed by DC_Postfix, so delivery notes and invoices
                 ' keep separate item layouts.
-                If FaSkl = eFaSkl.Sklad Then
+                If FaSkl = eFaSkl.SKL Then
                     polvyicka.DC_Postfix = "VEDL"
 
                 Else
@@ -143,7 +143,7 @@ Namespace EcoSun.Win.Fenrevel
                 End If
 
                 polvyicka.ZakazEdit = True
-                polvyicka.TpohPanelu = eTpoh.VF
+                polvyicka.TpohPanelu = eTpoh.VE
                 polvyicka.InitAsChildPanel(UPanelGridVe, "Polozky", GetType(EditPolVE), Me.AplikaciaWin, False, False)
                 polvyicka.SchovajToolbar(False)
 
@@ -346,8 +346,8 @@ Namespace EcoSun.Win.Fenrevel
         Private Sub NastavTabZberneDL()
             ' Collected delivery notes apply only to invoices, so the tab is hidden for the stock
             ' view.
-            TabPageZberneDL.Visibility = UPanelGridVe.FaSkl = eFaSkl.Faktura
-            TabPageZberneDL.PageVisible = UPanelGridVe.FaSkl = eFaSkl.Faktura
+            TabPageZberneDL.Visibility = UPanelGridVe.FaSkl = eFaSkl.FA
+            TabPageZberneDL.PageVisible = UPanelGridVe.FaSkl = eFaSkl.FA
         End Sub
 
         Private Sub BTextEdit1_Validated(sender As Object, e As EventArgs) Handles BTextEditObjednavka.Validated

@@ -91,7 +91,7 @@ Partial Public Class uPanelGridVe
 
         If EditDoklad.JeFA Then
             'Ak je to faktura, tak sa povesia pravidla ako je btn Uhrada an FA
-            If CoRobit = eAkeSaldo.Uhrada Then  'uhrada
+            If CoRobit = eAkeSaldo.Úhrada Then  'uhrada
                 ' The call with True only decides whether to ask. If the user agrees, the call
                 ' with False replaces the normal payment dialog. For Saldo the normal dialog is
                 ' always used.
@@ -113,7 +113,7 @@ Partial Public Class uPanelGridVe
             GridView.RefreshRow(GridView.FocusedRowHandle)
             RefreshGrid()
         Else
-            If CoRobit = eAkeSaldo.Uhrada Then
+            If CoRobit = eAkeSaldo.Úhrada Then
                 Info.Vystraha("Úhradu je možné pridať len k faktúre.")
             Else
                 Info.Vystraha("Saldo je možné zobraziť len k faktúre.")
@@ -272,7 +272,7 @@ Partial Public Class uPanelGridVe
                     ' Only the first matching condition in this chain applies. A delivery note
                     ' used on a collective invoice is judged by that rule alone, whatever its
                     ' credit-note or delivery state.
-                    If vDoklad.TypZbernehoDokladu = eTypZbernyDoklad.DL And vDoklad.ZbernaFa IsNot Nothing Then
+                    If vDoklad.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL And vDoklad.ZbernaFa IsNot Nothing Then
                         If ADE.Nastavenia.UzivatelOasis.PovolitOpravuZbernychDL Then
                             Info.Vystraha($"Dodací list by sa nemal opravovať, lebo je použitý na zbernej faktúre {DirectCast(vDoklad.ZbernaFa, tDokladFS).CisloFa}.")
                         Else
@@ -290,7 +290,7 @@ Partial Public Class uPanelGridVe
                     ElseIf DirectCast(vDoklad, tDokladFS).Rozvoz IsNot Nothing Then
                         'ako je doklad je priradeny za rozvozu, uzamkni polozky dokladu (ponuky a asory)
                         EDP.DisabledUiControls = DisabledUiControls.Polozky
-                    ElseIf vDoklad.TypZbernehoDokladu = eTypZbernyDoklad.FA And vDoklad.ZberneDl.Count <> 0 Then
+                    ElseIf vDoklad.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA And vDoklad.ZberneDl.Count <> 0 Then
                         Info.Vystraha($"Zberná faktúra je vytvorená z {vDoklad.ZberneDl.Count} DL. Opravou môžete spôsobiť nesúlad medzi položkami DL a FA.")
                     ElseIf DirectCast(vDoklad, tDokladFS).CisloDobropisu <> 0 Then
                         Info.Vystraha($"K dokladu bol vystavený dobropis číslo {DirectCast(vDoklad, tDokladFS).CisloDobropisu}. Oprava bude možná až po zrušení dobropisu.")
@@ -342,7 +342,7 @@ Partial Public Class uPanelGridVe
     End Sub
 
     Private Sub BarButtonItemUhrada_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemUhrada.ItemClick
-        urobUhraduSaldo(eAkeSaldo.Uhrada)
+        urobUhraduSaldo(eAkeSaldo.Úhrada)
     End Sub
 
     Private Sub BarButtonItemSaldo_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemSaldo.ItemClick
