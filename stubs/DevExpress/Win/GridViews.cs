@@ -267,8 +267,8 @@ namespace DevExpress.XtraGrid.Views.Base
     public delegate void InvalidRowExceptionEventHandler(object sender, InvalidRowExceptionEventArgs e);
     public partial class InitNewRowEventArgs : EventArgs { public InitNewRowEventArgs(int rowHandle) { RowHandle = rowHandle; } public int RowHandle { get; } }
     public delegate void InitNewRowEventHandler(object sender, InitNewRowEventArgs e);
-    public partial class CustomRowFilterEventArgs : EventArgs { public CustomRowFilterEventArgs(int listSourceRow, bool visible) { ListSourceRow = listSourceRow; Visible = visible; } public int ListSourceRow { get; } public bool Visible { get; set; } public bool Handled { get; set; } }
-    public delegate void RowFilterEventHandler(object sender, CustomRowFilterEventArgs e);
+    public partial class RowFilterEventArgs : EventArgs { public RowFilterEventArgs(int listSourceRow, bool visible) { ListSourceRow = listSourceRow; Visible = visible; } public int ListSourceRow { get; } public bool Visible { get; set; } public bool Handled { get; set; } }
+    public delegate void RowFilterEventHandler(object sender, RowFilterEventArgs e);
     public partial class CustomColumnSortEventArgs : EventArgs { public GridColumn Column { get; set; } public object Value1 { get; set; } public object Value2 { get; set; } public int Result { get; set; } public bool Handled { get; set; } public int ListSourceRowIndex1 { get; set; } public int ListSourceRowIndex2 { get; set; } public ColumnSortOrder SortOrder { get; set; } }
     public delegate void CustomColumnSortEventHandler(object sender, CustomColumnSortEventArgs e);
     public partial class ViewFocusEventArgs : EventArgs { }
@@ -447,7 +447,7 @@ namespace DevExpress.XtraGrid.Views.Base
             {
                 var r = list[i];
                 bool vis = true;
-                if (CustomRowFilter != null) { var e = new CustomRowFilterEventArgs(i, true); CustomRowFilter(this, e); if (e.Handled) vis = e.Visible; }
+                if (CustomRowFilter != null) { var e = new RowFilterEventArgs(i, true); CustomRowFilter(this, e); if (e.Handled) vis = e.Visible; }
                 if (vis && ActiveFilterEnabled && !string.IsNullOrEmpty(activeFilterString)) vis = new DevExpress.Xpo.Helpers.ObjectEvaluator(null).Fit(r, ActiveFilterCriteria);
                 if (vis && !string.IsNullOrEmpty(FindFilterText)) vis = Columns.Any(c => c.Visible && (GetColumnValue(r, c, i)?.ToString() ?? "").IndexOf(FindFilterText, StringComparison.CurrentCultureIgnoreCase) >= 0);
                 if (vis) rows.Add(r);

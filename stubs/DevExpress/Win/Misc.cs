@@ -515,7 +515,6 @@ namespace DevExpress.Utils.Serializing
         void ResetProperties(OptionsLayoutBase options);
     }
     public interface IXtraSerializable { void OnEndDeserializing(string restoredVersion); void OnEndSerializing(); void OnStartDeserializing(LayoutAllowEventArgs e); void OnStartSerializing(); }
-    public partial class LayoutAllowEventArgs : EventArgs { public bool Allow { get; set; } = true; public string PreviousVersion { get; set; } }
     public partial class XtraSerializableProperty : Attribute { public XtraSerializableProperty() { } public XtraSerializableProperty(int order) { } public XtraSerializableProperty(XtraSerializationVisibility v) { } public XtraSerializableProperty(XtraSerializationVisibility v, bool b) { } }
     public enum XtraSerializationVisibility { Hidden, Visible, Content, Collection, Reference, SimpleCollection, NameCollection }
 }

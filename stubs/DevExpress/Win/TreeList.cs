@@ -424,7 +424,7 @@ namespace DevExpress.XtraTreeList.Nodes
         public void SetValue(TreeListColumn c, object v) { if (c == null) return; TreeList?.RaiseCellValueChanging(this, c, v); values[c] = v; if (DataRecord != null) { var pd = TypeDescriptor.GetProperties(DataRecord).Find(c.FieldName, true); if (pd != null && !pd.IsReadOnly) try { pd.SetValue(DataRecord, v); } catch { } } TreeList?.RaiseCellValueChanged(this, c, v); }
         public void SetValue(string fieldName, object v) => SetValue(TreeList?.Columns.ColumnByFieldName(fieldName), v);
         public void SetValue(int columnIndex, object v) => SetValue(TreeList?.Columns[columnIndex], v);
-        public string GetDisplayText(TreeListColumn c) { var v = GetValue(c); return c?.ColumnEdit != null ? c.ColumnEdit.GetDisplayText(v) : c != null && !c.Format.IsEmpty ? c.Format.GetDisplayText(v) : Convert.ToString(v); }
+        public string GetDisplayText(TreeListColumn c) { var v = GetValue(c); var t = c?.ColumnEdit != null ? c.ColumnEdit.GetDisplayText(v) : c != null && !c.Format.IsEmpty ? c.Format.GetDisplayText(v) : Convert.ToString(v); return TreeList != null ? TreeList.RaiseCustomColumnDisplayText(this, c, v, t) : t; }
         public string GetDisplayText(string fieldName) => GetDisplayText(TreeList?.Columns.ColumnByFieldName(fieldName));
         public string GetDisplayText(int columnIndex) => GetDisplayText(TreeList?.Columns[columnIndex]);
         public object this[object column] { get => column is TreeListColumn c ? GetValue(c) : column is string s ? GetValue(s) : column is int i ? GetValue(i) : null; set { if (column is TreeListColumn c) SetValue(c, value); else if (column is string s) SetValue(s, value); else if (column is int i) SetValue(i, value); } }

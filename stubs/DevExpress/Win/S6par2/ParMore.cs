@@ -2,6 +2,7 @@
 // layout is restored; Allow = false keeps the current one), the style controller of the property grid's
 // description panel, and the numeric mask manager type that designer code names in MaskSettings.
 using System;
+using DevExpress.Utils;
 using DevExpress.Utils.Serializing;
 using DevExpress.XtraEditors;
 
