@@ -18,6 +18,9 @@ Public Enum GridStatusBar
     ZobrazAutoProgressBar = Moznosti.Zobrazit
     ' g003: no bar, as 003's GridSpracovanieMzdy names it
     NoItems = Moznosti.Skryt
+    ' g002e: 002's GridInventurneDoklady ("nothing"), uPanelDvaGridyParametre ("no")
+    Nic = Moznosti.Skryt
+    No = Moznosti.Skryt
 End Enum
 
 ''' <summary>The same choice as GridPenaznyDennikDoklad's designer names it.</summary>

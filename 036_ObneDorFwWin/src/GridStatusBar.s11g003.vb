@@ -12,6 +12,9 @@ End Enum
 
 Public Enum eGridStatusBar
     miNone = Moznosti.Skryt
+    ' g002e: 002's GridEfakturyPrijate (the standard bar), GridParameterSkupina ("has none")
+    Standard = Moznosti.Predvolene
+    NEMA = Moznosti.Skryt
 End Enum
 
 Public Enum PanelStatusBar

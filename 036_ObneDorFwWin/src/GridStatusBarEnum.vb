@@ -4,4 +4,7 @@
 ''' </summary>
 Public Enum GridStatusBarEnum
     None = Moznosti.Predvolene
+    ' g002e: as 002's designers name them: "do not show" (EditDelenie), "automatic" (EditZlavaMnozstevna1)
+    Nezobrazovat = Moznosti.Skryt
+    Automaticky = Moznosti.Predvolene
 End Enum

@@ -52,7 +52,7 @@ namespace DevExpress.XtraEditors.Repository
         public event CustomDisplayTextEventHandler CustomDisplayText;
         public event EventHandler Enter;
         public event EventHandler Leave;
-        public event EventHandler Validating;
+        public event CancelEventHandler Validating;
         public event KeyEventHandler KeyDown;
         public event KeyPressEventHandler KeyPress;
         public event KeyEventHandler KeyUp;
@@ -134,7 +134,7 @@ namespace DevExpress.XtraEditors.Repository
         internal void RaiseDoubleClick(object s) => DoubleClick?.Invoke(s, EventArgs.Empty);
         internal void RaiseModified(object s) => Modified?.Invoke(s, EventArgs.Empty);
         internal void RaiseMouseDown(object s, MouseEventArgs e) => MouseDown?.Invoke(s, e);
-        internal void RaiseValidating(object s) => Validating?.Invoke(s, EventArgs.Empty);
+        internal void RaiseValidating(object s) => Validating?.Invoke(s, new CancelEventArgs());
     }
     public partial class RepositoryItemTextEdit : RepositoryItem
     {

@@ -226,7 +226,7 @@ Public Class Generovanie123kurier
         Order.services.d12 = False
         ' A variable symbol of "0" or empty is replaced by the external order number.
         Dim varSymbol = If(dok.VS.IsNotEmpty AndAlso dok.VS <> "0", dok.VS, dok.CisloExternejOBJ)
-        If dok.FormaUhrady = eFormaUhrady.Dobierka Then
+        If dok.FormaUhrady = eFormaUhrady.DOB Then
             If dok.CudziaMena Then
                 ' On the Czech route, foreign-currency cash on delivery is rounded to zero
                 ' decimals.

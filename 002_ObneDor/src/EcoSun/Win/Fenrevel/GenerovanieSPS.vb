@@ -96,9 +96,9 @@ Public Class GenerovanieSPS
     ' The cash-on-delivery sum is filled only for card payment, else 0. The currency depends on
     ' CudziaMena alone, with no check that Mena is set.
     If CType(pDoklad, tDokladFenrevelShop).CudziaMena Then
-      sLine = sLine & String.Format("{0};", If(CType(pDoklad, tDoklad).FormaUhrady = eFormaUhrady.Karta, CType(pDoklad, tDoklad).CmCelkom, 0).ToStringInvariant(2, 2))
+      sLine = sLine & String.Format("{0};", If(CType(pDoklad, tDoklad).FormaUhrady = eFormaUhrady.PlatobnaKarta, CType(pDoklad, tDoklad).CmCelkom, 0).ToStringInvariant(2, 2))
     Else
-      sLine = sLine & String.Format("{0};", If(CType(pDoklad, tDoklad).FormaUhrady = eFormaUhrady.Karta, CType(pDoklad, tDoklad).Celkom, 0).ToStringInvariant(2, 2))
+      sLine = sLine & String.Format("{0};", If(CType(pDoklad, tDoklad).FormaUhrady = eFormaUhrady.PlatobnaKarta, CType(pDoklad, tDoklad).Celkom, 0).ToStringInvariant(2, 2))
     End If
     sLine = sLine & "4;" 'Typ dobierky
     sLine = sLine & "1;" 'Stranu plati prijemca

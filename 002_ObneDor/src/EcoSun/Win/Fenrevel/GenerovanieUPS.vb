@@ -139,7 +139,7 @@ Public Class GenerovanieUPS
         vText &= Space(2)                                      ' 1004 - Predmet c. 1 - ITEM NUMBER ONE = 2
         ' Cash on delivery is filled only for the Dobierka payment form; every other form writes
         ' 0.
-        vText &= Velkost(If(pDoklad.FormaUhrady = eFormaUhrady.Dobierka, pDoklad.Celkom, 0D).ToStringInvariant(2, 2), 9)  ' 1006 - Vyska dobierky = 9
+        vText &= Velkost(If(pDoklad.FormaUhrady = eFormaUhrady.DOB, pDoklad.Celkom, 0D).ToStringInvariant(2, 2), 9)  ' 1006 - Vyska dobierky = 9
         vText &= Velkost("1", 2)                               ' 1015 - Pocet dobierek = 2
         vText &= Space(1)                                      ' 1017 - tabulator = 1
         vText &= Velkost(If(JeZahranicna(pDoklad), ADE.Nastavenia.GlobalOasis.UPSpoistkaZahranicna.ToStringInvariant(2, 2), ADE.Nastavenia.GlobalOasis.UPSpoistkaTuzemska.ToStringInvariant(2, 2)), 9)  ' 1018 - Vyska poistky = 9

@@ -411,7 +411,7 @@ Public Class ImportIneMrpObjednavkaPrima
 
 
             Dim sg As Data.tKarta = New Data.tKartaSkladova(Uow2)
-            sg.Typ = Data.eTypKarty.Sklad
+            sg.Typ = Data.eTypKarty.Tovar
             sg.Katalog = contiKat
 
             ' The warehouse is reloaded into Uow2 because XPO objects cannot be linked across

@@ -402,7 +402,7 @@ Public Class ImportIneTXT_LIRA
                                         lOrganizacia.Oid = Guid.NewGuid
                                         lOrganizacia.Nazov = lZaznamTemp.Split("+"c)(4)
                                         lOrganizacia.EAN = lZaznamTemp.Split("+"c)(2).Split(":"c)(0)
-                                        lOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba
+                                        lOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický
                                         Dim lAdresa As New tAdresa(uow)
                                         lAdresa.Ulica = lZaznamTemp.Split("+"c)(5)
                                         lAdresa.Mesto = lZaznamTemp.Split("+"c)(6)

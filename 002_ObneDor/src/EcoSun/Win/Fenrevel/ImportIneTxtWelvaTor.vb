@@ -543,7 +543,7 @@ Public Class ImportIneTxtWelvaTor
 
             newKarta = New tKartaNeskladova(UowInsert)
             newKarta.Katalog = newKatalog
-            newKarta.Typ = eTypKarty.Neskladova
+            newKarta.Typ = eTypKarty.Neskladová
             Dim Ucet As tUcetAnalytika = Uow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse($"{NameOf(tUcetAnalytika.Ucet)}= ? ", "60499"))
             newKarta.UcetNeskladovy = Ucet
             ' The warehouse is re-fetched so it belongs to UowInsert; objects from different

@@ -721,7 +721,7 @@ Public Class ImportIneXml_HeliosFD
 			lOasisKarta = New tKartaSkladova(lUow)
 
 			lOasisKarta.Katalog = lOasisKatalog
-			lOasisKarta.Typ = eTypKarty.SkladovaKarta
+			lOasisKarta.Typ = eTypKarty.Tovar
 			' The warehouse comes from another session and must be fetched into lUow before it is
 			' assigned.
 			lOasisKarta.Sklad = lUow.GetObjectByOid(Of tSklad)(contiSklad)

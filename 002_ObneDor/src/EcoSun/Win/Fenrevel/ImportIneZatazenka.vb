@@ -869,7 +869,7 @@ Public Class ImportIneZatazenka
             ' catalogue number and store.
             lKarta = New tKartaSkladova(lUowDruhe)
             lKarta.Katalog = lKatalog
-            lKarta.Typ = eTypKarty.Skladova
+            lKarta.Typ = eTypKarty.Tovar
             ' XPO objects cannot be shared across sessions, so the store is reloaded into
             ' lUowDruhe.
             lKarta.Sklad = lUowDruhe.GetObjectByOid(Of tSklad)(contiSklad)

@@ -610,7 +610,7 @@ Public Class ImportIneZatazenkaAlnovel
             ' gets here when no card exists for this warehouse.
             lKartaSkladova = New [tKartaSkladova](UowLocal)
             lKartaSkladova.Katalog = lKatalog
-            lKartaSkladova.Typ = eTypKarty.Skladova
+            lKartaSkladova.Typ = eTypKarty.Tovar
 
             ' Ak existuje, prepojím s aktuálnym UOW
             lKartaSkladova.Sklad = UowLocal.GetObjectByOid(Of [tSklad])(contiSklad)

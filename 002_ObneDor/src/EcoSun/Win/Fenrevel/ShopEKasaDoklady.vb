@@ -62,10 +62,10 @@ Public Class ShopEKasaDoklady
     For poradie As Integer = DokladOd To DokladDo
       pocetAkt += 1
       ObneDor.Fw.Win.AplikaciaWin.AktualizujProgress($"Doklady z CHDÚ {pocetAkt}/{pocet}", String.Empty, String.Empty, pocetAkt, True, False)
-      If Fw.Base.PomocneFunkcie.ProgressCancelled Then
+      If Fw.Data.PomocneFunkcie.ProgressCancelled Then
         ' The flag is cleared so the next progress run does not stop at once; receipts read so far
         ' are still shown.
-        Fw.Base.PomocneFunkcie.ProgressCancelled = False
+        Fw.Data.PomocneFunkcie.ProgressCancelled = False
         ObneDor.Fw.Win.AplikaciaWin.AktualizujProgress(String.Empty, String.Empty, String.Empty, -3, False, False)
         Exit For
       End If

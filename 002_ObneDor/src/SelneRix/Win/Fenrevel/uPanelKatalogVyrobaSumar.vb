@@ -312,7 +312,7 @@ Public Class uPanelKatalogVyrobaSumar
         Next
     End Sub
 
-    Private Sub SumarRiadokDopln(pTypRiadku As ObneDor.EcoSun.Data.eTypRiadku, pTypKoeficientu As tVyrobaKatalogSumar.eTypKoeficientu, pPoradie As Integer, pPopis As String, pKoeficient As Decimal, pVysledok As Decimal, pUlozene As Decimal, pOptimalne As Decimal)
+    Private Sub SumarRiadokDopln(pTypRiadku As tVyrobaKatalogSumar.eTypRiadku, pTypKoeficientu As tVyrobaKatalogSumar.eTypKoeficientu, pPoradie As Integer, pPopis As String, pKoeficient As Decimal, pVysledok As Decimal, pUlozene As Decimal, pOptimalne As Decimal)
         Dim sum As tVyrobaKatalogSumar = New tVyrobaKatalogSumar(Uow) With {
             .TypRiadku = pTypRiadku,
             .TypKoeficientu = pTypKoeficientu,

@@ -130,6 +130,12 @@ Public Class tVyrobaKatalogSumar
         Selling
         Average
         Marza
+        ' g002e: 002's uPanelKatalogVyrobaSumar: material and labour rows (no coefficient; "Normalny"), the overhead
+        ' coefficient rows OPN (other direct costs), VR (production overhead), SR (administrative overhead)
+        Material = Normalny
+        OstatnyPriamyNaklad
+        VyrobnaRezia
+        SpravnaRezia
     End Enum
 
 End Class
