@@ -575,6 +575,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool SetRowCellValue(int rowHandle, GridColumn column, object value)
         {
             var row = GetRow(rowHandle); if (row == null || column == null) return false;
+            var oldValue = GetRowCellValue(rowHandle, column);
             CellValueChanging?.Invoke(this, new CellValueChangedEventArgs(rowHandle, column, value));
             if (column.UnboundType != UnboundColumnType.Bound && CustomUnboundColumnData != null) { var e = new CustomColumnDataEventArgs(column, GetDataSourceRowIndex(rowHandle), row, false) { Value = value }; CustomUnboundColumnData(this, e); }
             else
@@ -585,7 +586,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 if (v != null && !(v is DBNull) && !pd.PropertyType.IsInstanceOfType(v)) { var t = Nullable.GetUnderlyingType(pd.PropertyType) ?? pd.PropertyType; try { v = t.IsEnum ? Enum.ToObject(t, v) : Convert.ChangeType(v, t); } catch { return false; } }
                 pd.SetValue(row, v is DBNull ? null : v);
             }
-            CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(rowHandle, column, value));
+            CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(rowHandle, column, value) { OldValue = oldValue });
             RefreshRow(rowHandle);
             return true;
         }

@@ -498,7 +498,6 @@ namespace DevExpress.XtraEditors.Repository
         public override BaseEdit CreateEditor() => new RadioGroup();
         public override string GetDisplayText(FormatInfo format, object editValue) { foreach (RadioGroupItem i in Items) if (LookUpData.Same(i.Value, editValue)) return i.Description; return base.GetDisplayText(format, editValue); }
     }
-    public enum RadioGroupItemsLayout { Default, Column, Flow }
     public partial class RepositoryItemHyperLinkEdit : RepositoryItemButtonEdit
     {
         public string Caption { get; set; }

@@ -134,3 +134,24 @@ namespace DevExpress.Utils
         public static implicit operator System.Windows.Forms.ImageList(ImageCollection c) => c?.ImageList;
     }
 }
+namespace DevExpress.XtraEditors
+{
+    /// <summary>How a radio group lays out its items (RepositoryItemRadioGroup.ItemsLayout).</summary>
+    public enum RadioGroupItemsLayout { Default, Column, Flow }
+}
+namespace DevExpress.XtraGrid.Views.Base
+{
+    public partial class CellValueChangedEventArgs
+    {
+        /// <summary>The cell's value before the change (GridView.SetRowCellValue reads it first).</summary>
+        public object OldValue { get; internal set; }
+    }
+}
+namespace DevExpress.XtraBars
+{
+    public partial class BarButtonItem
+    {
+        /// <summary>The item's width when shown large in a ribbon (kept as set; the stand-in's bars size items by text).</summary>
+        public int LargeWidth { get; set; }
+    }
+}

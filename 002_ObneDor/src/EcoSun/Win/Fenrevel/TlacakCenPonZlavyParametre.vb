@@ -21,7 +21,7 @@ Public Class TlacakCenPonZlavyParametre : Implements iTlacDokladu
         MyBase.New(lParamParEcoSun, lstruTlacakTree, lAplikaciaWinEcoSun)
         ' Pridá všetky komponenty inicializácie pod InitializeComponent volanie
         InitializeComponent()
-        Me.TypParametrov = eGroupNastavenieTlace.PonukyFaktur
+        Me.TypParametrov = eGroupNastavenieTlace.Vlastne
         Inicializacia()
     End Sub
 

@@ -27,7 +27,7 @@ Public Class TlacakEcoSunZGriduDashPrehlady
     Public Overrides Function Tlac(ByVal odkial As eGroupNastavenieTlace, ByVal cotlacim As eTypTlace) As Boolean
         ' The caller's odkial is always replaced, so every print goes through the GridPomNazov
         ' setting.
-        odkial = eGroupNastavenieTlace.GridPomNazov
+        odkial = eGroupNastavenieTlace.PodlaGridu
         Dim lBool As Boolean = MyBase.Tlac(odkial, cotlacim)
         If lBool = False Then Return True
         PripravMainKolekciu(odkial)

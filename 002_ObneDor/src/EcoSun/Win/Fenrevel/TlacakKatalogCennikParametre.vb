@@ -12,7 +12,7 @@ Public Class TlacakKatalogCennikParametre
         InitializeComponent()
         ' Only this constructor marks the panel as a parameter panel. The parameterless one keeps
         ' whatever the base sets.
-        TypParametrov = eGroupNastavenieTlace.Parametre
+        TypParametrov = eGroupNastavenieTlace.Vlastne
     End Sub
 
 #End Region

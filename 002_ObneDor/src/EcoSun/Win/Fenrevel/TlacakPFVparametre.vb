@@ -20,7 +20,7 @@ Public Class TlacakPFVparametre
     Sub New(ByVal lParamParEcoSun As TlacakParametreEcoSun, ByVal lstruTlacakTree As TlacakForm.TlacakTreeItem, ByVal lAplikaciaWinEcoSun As AplikaciaWinEcoSun)
         MyBase.New(lParamParEcoSun, lstruTlacakTree, lAplikaciaWinEcoSun)
         InitializeComponent()
-        TypParametrov = eGroupNastavenieTlace.Objednavka
+        TypParametrov = eGroupNastavenieTlace.Vlastne
         Inicializacia()
     End Sub
 

@@ -19,7 +19,7 @@ Public Class TlacakPaletySSCCparametre
         MyBase.New(parametre, polozka, aplikacia)
         InitializeComponent()
 
-        TypParametrov = eGroupNastavenieTlace.Paleta
+        TypParametrov = eGroupNastavenieTlace.Vlastne
 
         ' Načítame adresy podľa odberateľa na doklade.
         Dim doklad = If(TryCast(parametre?.Panel?.FocusedObject, tDlPaleta)?.Doklad, TryCast(parametre?.Panel?.ParentObject, tDokladVE))
