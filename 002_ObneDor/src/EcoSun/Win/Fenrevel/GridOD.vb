@@ -14,7 +14,7 @@ Partial Public Class GridOD
     Public Sub New(ByVal lAplikaciaWin As Fw.Win.AplikaciaWin)
         MyBase.New(lAplikaciaWin)
         Me.Name = "GridOD"
-        FaSkl = eFaSkl.Sklad
+        FaSkl = eFaSkl.Skl
         Me.Text = "Objednávky došlé"
         ' Only records with OBJ set to True are listed here.
         CriteriaFaDl = DevExpress.Data.Filtering.CriteriaOperator.Parse("OBJ=?", True)

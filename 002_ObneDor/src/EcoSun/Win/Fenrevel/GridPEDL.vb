@@ -12,7 +12,7 @@ Public Class GridPEDL
     Public Sub New(ByVal lAplikaciaWin As Fw.Win.AplikaciaWin)
         MyBase.New(lAplikaciaWin)
         Me.Name = "GridPEDL"
-        FaSkl = eFaSkl.Sklad
+        FaSkl = eFaSkl.Skl
         Me.Text = "DL došlé (príjemky)"
         ' Both parameters are True, so a row is listed when it is a delivery note or when it was
         ' removed from stock.

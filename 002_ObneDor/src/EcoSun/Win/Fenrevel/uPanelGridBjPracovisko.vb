@@ -71,7 +71,7 @@ Public Class uPanelGridBjPracovisko
 
 		' The machine side is only required while box calculation is off; with it on, the Strana
 		' column is hidden in PoInitPanelu, so the side can't be entered from this grid.
-		If Pracovisko.Strana = tBjPracovisko.eStrana.Nedefinovane AndAlso TorteVanVypocet.Zapnuty(AWE.AplikaciaDataEcoSun) = False Then
+		If Pracovisko.Strana = tBjPracovisko.eStrana.Nedefinovana AndAlso TorteVanVypocet.Zapnuty(AWE.AplikaciaDataEcoSun) = False Then
 			Info.Zakaz("Pracovisko nemá zadanú stranu stroja!")
 			Return False
 		End If
