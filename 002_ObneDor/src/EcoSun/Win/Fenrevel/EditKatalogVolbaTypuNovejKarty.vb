@@ -27,9 +27,9 @@ Namespace EcoSun.Win.Fenrevel
             ' Charakter unchanged, yet the dialog still returns OK.
             Select Case Convert.ToInt32(BRadioGroupTyp.EditValue)
                 Case 1
-                    _Charakter = eCharakterKarty.Sklad
+                    _Charakter = eCharakterKarty.Skladová
                 Case 2
-                    _Charakter = eCharakterKarty.NeskladovaPolozka
+                    _Charakter = eCharakterKarty.Neskladová
                 Case 3
                     _Charakter = eCharakterKarty.Obal
                 Case 4

@@ -351,9 +351,9 @@ Public Class ImportIneShoptet
                 lOrganizacia.TypPartnera = EnumTypPartnera.Odberatel
                 'ak nema ICO nastav subjekt Fyzicka Osoba
                 If (lOrganizacia.ICO.IsEmpty) Then
-                    lOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba
+                    lOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický
                 Else
-                    lOrganizacia.PravnySubjekt = EnumPravnySubjekt.PravnickaOsoba
+                    lOrganizacia.PravnySubjekt = EnumPravnySubjekt.Právnický
                 End If
             End If
 
@@ -437,7 +437,7 @@ Public Class ImportIneShoptet
         End If
 
         ' Existing cards that are found are switched to non-stock too, not only new ones.
-        hladanaKarta.Typ = eTypKarty.Neskladova
+        hladanaKarta.Typ = eTypKarty.Neskladová
 
         Dim lUcet As tUcetAnalytika = Nothing
 
@@ -446,7 +446,7 @@ Public Class ImportIneShoptet
         '(Ak) pokracuj ...
         Polozka.SkladKarta = hladanaKarta
         If Not lUcet Is Nothing Then
-            If hladanaKarta.Typ = eTypKarty.Neskladova Then
+            If hladanaKarta.Typ = eTypKarty.Neskladová Then
                 Polozka.UcetFaPol = lUcet
             End If
 
@@ -551,7 +551,7 @@ Public Class ImportIneShoptet
             End If
             'Zaloz kartu a vloz ju do katalogu.
             vysledokKarta = New tKartaNeskladova(UoWUSP)
-            vysledokKarta.Typ = eTypKarty.Neskladova
+            vysledokKarta.Typ = eTypKarty.Neskladová
             vysledokKarta.Katalog = KatalogKarta
             'zatial nacitanie uctu zruseno!!!!
             Dim tUcet As tUcetAnalytika = Nothing

@@ -218,9 +218,9 @@ Namespace EcoSun.Win.Fenrevel
                         ' Card types not listed, and lines without a card, become neskladova.
                         If pPolozka.SkladKarta IsNot Nothing Then
                             Select Case pPolozka.SkladKarta.Typ
-                                Case eTypKarty.Vyrobok
+                                Case eTypKarty.Výrobok
                                     PridajVystupRiadok(lVystup, "PolozkaTyp", "vyrobok")
-                                Case eTypKarty.Material
+                                Case eTypKarty.Materiál
                                     PridajVystupRiadok(lVystup, "PolozkaTyp", "material")
                                 Case eTypKarty.Tovar
                                     PridajVystupRiadok(lVystup, "PolozkaTyp", "tovar")

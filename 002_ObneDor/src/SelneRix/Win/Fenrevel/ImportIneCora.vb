@@ -320,9 +320,9 @@ Public Class ImportIneCora
                 ' legal entity.
                 If lOrganizacia.ICO.IsEmpty _
                     Then
-                    lOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba
+                    lOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický
                 Else
-                    lOrganizacia.PravnySubjekt = EnumPravnySubjekt.PravnickaOsoba
+                    lOrganizacia.PravnySubjekt = EnumPravnySubjekt.Právnický
                 End If
             End If
 
@@ -370,7 +370,7 @@ Public Class ImportIneCora
             iKartu = ZalozKartu(pRiadok, Uow, iCislo, sSklad)
         End If
         ' Every card used here is set to non-stock type, including existing ones.
-        iKartu.Typ = eTypKarty.NeskladovaPolozka
+        iKartu.Typ = eTypKarty.Neskladová
 
         Dim Ucet As tUcetAnalytika = Nothing
         ' Field 30 holds the account number and defaults to 602400. If no such account exists,
@@ -387,7 +387,7 @@ Public Class ImportIneCora
         VPolozka.SkladKarta = iKartu
 
         If Ucet IsNot Nothing Then
-            If iKartu.Typ = eTypKarty.NeskladovaPolozka Then
+            If iKartu.Typ = eTypKarty.Neskladová Then
                 VPolozka.UcetFaPol = Ucet
             End If
 
@@ -461,7 +461,7 @@ Public Class ImportIneCora
             End If
 
             iKarta = New tKartaNeskladova(UowIn)
-            iKarta.Typ = eTypKarty.NeskladovaPolozka
+            iKarta.Typ = eTypKarty.Neskladová
             iKarta.Katalog = iKatalog
 
             Dim Ucet As tUcetAnalytika = Nothing

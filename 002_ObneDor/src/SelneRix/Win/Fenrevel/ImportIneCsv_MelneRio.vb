@@ -441,9 +441,9 @@ Public Class ImportIneCsv_MelneRio
                 aplComp.PostovaAdresa = aplAddr
                 aplComp.Adresy.Add(aplAddr)
 
-                aplComp.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba
+                aplComp.PravnySubjekt = EnumPravnySubjekt.Fyzický
                 ' The second assignment wins, so new customers are always legal persons (PO).
-                aplComp.PravnySubjekt = EnumPravnySubjekt.PO
+                aplComp.PravnySubjekt = EnumPravnySubjekt.Právnický
 
                 aplComp.PoznamkaText = "MelneRio CSV"
             End If
@@ -742,7 +742,7 @@ Public Class ImportIneCsv_MelneRio
             Dim contiProduct As tKarta
             contiProduct = New tKartaNeskladova(aoUow)
             contiProduct.Katalog = conitCatalogy
-            contiProduct.Typ = eTypKarty.ZASOBA
+            contiProduct.Typ = eTypKarty.Tovar
             contiProduct.Sklad = aoUow.GetObjectByOid(contiSklad)
             aoUow.CommitChanges()
             aiKartaOid = contiProduct.Oid
@@ -772,7 +772,7 @@ Public Class ImportIneCsv_MelneRio
             Dim contiProduct As tKarta
             contiProduct = New tKartaNeskladova(aoUow)
             contiProduct.Katalog = conitCatalogy
-            contiProduct.Typ = eTypKarty.ZASOBA
+            contiProduct.Typ = eTypKarty.Tovar
             contiProduct.UcetNeskladovy = aoUow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse("Ucet = ?", pRiadok.Split(";")(11)))
             contiProduct.Sklad = aoUow.GetObjectByOid(contiSklad)
             aoUow.CommitChanges()
