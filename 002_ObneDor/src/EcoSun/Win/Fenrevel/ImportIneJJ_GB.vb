@@ -261,7 +261,7 @@ Public Class ImportIneJJ_GB
             lDoklad.FakturacnaAdresa = lDoklad.Organizacia.FakturacnaAdresa
             If polozky.Count = 12 Then
                 If pRiadok.Split(";"c)(11) = "o" Or pRiadok.Split(";"c)(11) = "O" Then
-                    lOrganizacia.PravnySubjekt = EnumPravnySubjekt.OsobaFO
+                    lOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický
                 End If
             End If
             ' Country names in several languages map to 2-letter codes. Any other value is tried
@@ -314,7 +314,7 @@ Public Class ImportIneJJ_GB
             lOrganizacia.Nazov = pRiadok.Split(";"c)(0)
             If polozky.Count = 12 Then
                 If pRiadok.Split(";"c)(11) = "o" Or pRiadok.Split(";"c)(11) = "O" Then
-                    lOrganizacia.PravnySubjekt = EnumPravnySubjekt.OsobaFO
+                    lOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický
                 End If
             End If
             lAdresa = New tAdresa(lUowImpIneEK)
@@ -487,7 +487,7 @@ Public Class ImportIneJJ_GB
 
         ' The "." card must exist in the warehouse, because its PlatnostKarty is read without a
         ' check. An invalid card is swapped for it, and the item name gets the "Neplatna." prefix.
-        If lSkladKarta.PlatnostKarty = ePlatnostKarty.Platna Then
+        If lSkladKarta.PlatnostKarty = ePlatnostKarty.PlatnaKarta Then
         Else
             lSkladKarta = lUowImpIneEK.FindObject(Of tKarta)(CriteriaOperator.Parse(String.Format("{0}.{1} = ? And ({2}.{3} = ?)", "Katalog", "Cislo", "Sklad", "Cislo"), ".", lSklad))
             lPol.SkladKarta = lSkladKarta

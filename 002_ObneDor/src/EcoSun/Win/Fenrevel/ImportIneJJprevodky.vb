@@ -439,7 +439,7 @@ Public Class ImportIneJJprevodky
 
         ' A card with catalog number "." must exist in that warehouse, because PlatnostKarty is
         ' read without a null check. Invalid cards are swapped for it.
-        If lKarta.PlatnostKarty = ePlatnostKarty.Neplatna Then
+        If lKarta.PlatnostKarty = ePlatnostKarty.NeplatnaKarta Then
 
             lKarta = lUnitOfWorkEcoSun.FindObject(Of tKarta)(CriteriaOperator.Parse(
                                                             String.Format("{0}.{1} = ? And (" & "{2}.{3} = ?)",
@@ -552,7 +552,7 @@ Public Class ImportIneJJprevodky
 
         ' An invalid card is replaced by the "." card of the warehouse; if that is missing, unit
         ' and VAT rate stay unset.
-        If lKarta.PlatnostKarty = ePlatnostKarty.Platna Then
+        If lKarta.PlatnostKarty = ePlatnostKarty.PlatnaKarta Then
         Else
             lKarta = Uow.FindObject(Of tKarta)(CriteriaOperator.Parse(
                                                             String.Format("{0}.{1} = ? And (" & "{2}.{3} = ?)",

@@ -1074,8 +1074,8 @@ Public Class ImportIneSuperfaktura
 
         saldoitem = New tSaldoPol(Uow)
 
-        saldoitem.Typ = eSaldoPolTyp.Uhrada
-        saldoitem.FormaUhrady = eFormaUhrady.Prevodom
+        saldoitem.Typ = eSaldoPolTyp.Úhrada
+        saldoitem.FormaUhrady = eFormaUhrady.PP
         saldoitem.Poznamka = ""
 
         saldoitem.Uhrada = CType(pRiadok.Split(";"c)(35), Decimal)
@@ -1132,7 +1132,7 @@ Public Class ImportIneSuperfaktura
             Dim lKarta As tKarta
 
             lKarta = New tKartaNeskladova(newUow)
-            lKarta.Typ = eTypKarty.Neskladova
+            lKarta.Typ = eTypKarty.Neskladová
             lKarta.Katalog = lKatalog
 
             lKarta.Sklad = newUow.GetObjectByOid(Of tSklad)(contiSklad)

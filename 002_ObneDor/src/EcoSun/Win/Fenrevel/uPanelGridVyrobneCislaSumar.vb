@@ -146,7 +146,7 @@ Public Class uPanelGridVyrobneCislaSumar
     Fw.Win.AplikaciaWin.SplashInit(sumarVyrobniCislaZoskupene.Count, "Prebieha prepočet výrobných čísiel...", String.Empty, String.Empty, True)
     For Each vc In sumarVyrobniCislaZoskupene
       pocetSpracovanych += 1
-      Fw.Win.AplikaciaWin.SplashUpdate(vc.Kod, , pocetSpracovanych)
+      Fw.Win.AplikaciaWin.SplashUpdate(vc.Kod, String.Empty, pocetSpracovanych)
       ' An existing row is matched on card, catalog and code only. The source year is not
       ' compared.
       Dim vcFinDslSumar As EcoSun.Data.tVyrobneCisloSumar = (From c In existujuceSumare Where c.KartaOid = vc.KartaOid And c.KatalogOid = vc.KatalogOid And c.VyrobneCislo = vc.Kod).FirstOrDefault
