@@ -707,8 +707,8 @@ namespace DevExpress.XtraGrid.Views.Base
         public GridColumn GetNearestCanFocusedColumn(GridColumn c) => c;
         public virtual void BestFitColumns() { }
         public void BestFitColumns(bool b) { }
-        public void StartIncrementalSearch(string text) { }
-        public void StopIncrementalSearch() { }
+        public void StartIncrementalSearch(string text) { incrementalText = text ?? ""; }
+        public void StopIncrementalSearch() { incrementalText = ""; }
         public string GetFilterDisplayText(ViewFilter f) => activeFilterString;
         public virtual void ShowCustomization() { }
         public virtual void HideCustomization() { }

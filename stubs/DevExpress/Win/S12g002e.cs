@@ -155,3 +155,40 @@ namespace DevExpress.XtraBars
         public int LargeWidth { get; set; }
     }
 }
+namespace DevExpress.XtraEditors.Controls
+{
+    public partial class RadioGroupItem
+    {
+        /// <summary>An item with a name (the designer's fifth argument) besides value, text, enabled and tag.</summary>
+        public RadioGroupItem(object value, string description, bool enabled, object tag, string name) : this(value, description, enabled, tag) { Name = name; }
+        public string Name { get; set; }
+    }
+}
+namespace DevExpress.Data
+{
+    public partial class BaseGridController
+    {
+        System.Func<string, System.Collections.Generic.IEnumerable<object>> shownValues;
+        /// <summary>Ties the controller to the grid view whose rows it reads (GridView.DataController).</summary>
+        internal BaseGridController ForView(XtraGrid.Views.Grid.GridView view)
+        {
+            shownValues = f => System.Linq.Enumerable.Select(System.Linq.Enumerable.Range(0, view.RowCount), i => view.GetRowCellValue(i, f));
+            return this;
+        }
+        /// <summary>The distinct values of a column over the view's rows (at most maxCount when above 0), in row order.</summary>
+        public object[] GetUniqueColumnValues(string fieldName, int maxCount, bool includeFilteredOut = false)
+        {
+            var v = System.Linq.Enumerable.Distinct(shownValues?.Invoke(fieldName) ?? new object[0]);
+            return System.Linq.Enumerable.ToArray(maxCount > 0 ? System.Linq.Enumerable.Take(v, maxCount) : v);
+        }
+    }
+}
+namespace DevExpress.XtraGrid.Views.Base
+{
+    public partial class ColumnView
+    {
+        string incrementalText = "";
+        /// <summary>The text of the incremental search in progress (StartIncrementalSearch); empty when none runs.</summary>
+        public string GetIncrementalText() => incrementalText;
+    }
+}

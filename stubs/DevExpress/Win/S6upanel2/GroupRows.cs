@@ -87,7 +87,7 @@ namespace DevExpress.XtraGrid.Views.Grid
     {
         DevExpress.Data.BaseGridController dataController;
         /// <summary>The view's data controller (made by CreateDataController on first use).</summary>
-        public DevExpress.Data.BaseGridController DataController => dataController ?? (dataController = CreateDataController());
+        public DevExpress.Data.BaseGridController DataController => dataController ?? (dataController = CreateDataController().ForView(this));
     }
 }
 

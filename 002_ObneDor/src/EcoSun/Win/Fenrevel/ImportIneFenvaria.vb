@@ -522,16 +522,16 @@ Public Class ImportIneFenvaria
                 ' The card is the first one whose catalogue number starts with the FenvariaKarta
                 ' setting, or with the fixed prefix when the setting is empty, in the chosen
                 ' warehouse.
-                lKarta = luow.FindObject(Of tKarta)(CriteriaOperator.Parse(String.Format("StartsWith({0}.{1}, ?) And ({2}.{3} = ?)", NameOf(tKarta.Katalog), NameOf(tKarta.Katalog.Cislo), NameOf(tKarta.Sklad), NameOf(tKarta.Sklad.Cislo)), "Tehosko", lSklad))
+                lKarta = luow.FindObject(Of tKarta)(CriteriaOperator.Parse(String.Format("StartsWith({0}.{1}, ?) And ({2}.{3} = ?)", NameOf(tKarta.Katalog), NameOf(tKatalog.Cislo), NameOf(tKarta.Sklad), NameOf(tSklad.Cislo)), "Tehosko", lSklad))
             Else
-                lKarta = luow.FindObject(Of tKarta)(CriteriaOperator.Parse(String.Format("StartsWith({0}.{1}, ?) And ({2}.{3} = ?)", NameOf(tKarta.Katalog), NameOf(tKarta.Katalog.Cislo), NameOf(tKarta.Sklad), NameOf(tKarta.Sklad.Cislo)), ParFenvariaKarta, lSklad))
+                lKarta = luow.FindObject(Of tKarta)(CriteriaOperator.Parse(String.Format("StartsWith({0}.{1}, ?) And ({2}.{3} = ?)", NameOf(tKarta.Katalog), NameOf(tKatalog.Cislo), NameOf(tKarta.Sklad), NameOf(tSklad.Cislo)), ParFenvariaKarta, lSklad))
             End If
 
             ' The fallback is the catalogue entry "." in the same warehouse. If that is missing
             ' too, the item has no card and MJ stays unset.
             If lKarta Is Nothing Then
                 'CHYBA...
-                lKarta = luow.FindObject(Of tKarta)(CriteriaOperator.Parse(String.Format("{0}.{1} = ? And ({2}.{3} = ?)", NameOf(tKarta.Katalog), NameOf(tKarta.Katalog.Cislo), NameOf(tKarta.Sklad), NameOf(tKarta.Sklad.Cislo)), ".", lSklad))
+                lKarta = luow.FindObject(Of tKarta)(CriteriaOperator.Parse(String.Format("{0}.{1} = ? And ({2}.{3} = ?)", NameOf(tKarta.Katalog), NameOf(tKatalog.Cislo), NameOf(tKarta.Sklad), NameOf(tSklad.Cislo)), ".", lSklad))
                 lPol.SkladKarta = lKarta
             Else
                 lPol.SkladKarta = lKarta
