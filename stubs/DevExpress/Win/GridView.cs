@@ -69,11 +69,6 @@ namespace DevExpress.XtraGrid.Views.Grid
     public partial class GridOptionsNavigation : ColumnViewOptionsNavigation { }
     public partial class GridOptionsDetail : ColumnViewOptionsDetail { }
     public partial class GridOptionsSelection : ColumnViewOptionsSelection { }
-    public partial class GridGroupSummaryItem : GridColumnSummaryItem
-    {
-        public GridGroupSummaryItem() { }
-        public GridGroupSummaryItem(SummaryItemType type, string fieldName, GridColumn showInColumn, string displayFormat) : base(type, fieldName, displayFormat) { ShowInGroupColumnFooter = showInColumn; }
-    }
     public partial class GridGroupSummaryItemCollection : List<GridSummaryItem>
     {
         public GridGroupSummaryItem Add(SummaryItemType type, string fieldName, GridColumn showInColumn, string displayFormat) { var s = new GridGroupSummaryItem(type, fieldName, showInColumn, displayFormat); Add(s); return s; }

@@ -192,3 +192,38 @@ namespace DevExpress.XtraGrid.Views.Base
         public string GetIncrementalText() => incrementalText;
     }
 }
+namespace DevExpress.XtraGrid
+{
+    /// <summary>A group summary (DevExpress.XtraGrid, where DevExpress has it; was in Views.Grid): shown in a column's group footer.</summary>
+    public partial class GridGroupSummaryItem : GridColumnSummaryItem
+    {
+        public GridGroupSummaryItem() { }
+        public GridGroupSummaryItem(Data.SummaryItemType type, string fieldName, Columns.GridColumn showInColumn, string displayFormat) : base(type, fieldName, displayFormat) { ShowInGroupColumnFooter = showInColumn; }
+    }
+}
+namespace DevExpress.XtraGrid.Columns
+{
+    public partial class GridColumn
+    {
+        /// <summary>The format of the column's values in group rows (kept as set, as DisplayFormat).</summary>
+        public Utils.FormatInfo GroupFormat { get; } = new Utils.FormatInfo();
+        /// <summary>The width that fits the content; the stand-in does not measure (BestFitColumns does nothing), so the current width.</summary>
+        public int GetBestWidth() => Width;
+    }
+}
+namespace DevExpress.Data
+{
+    public partial class CustomSummaryEventArgs
+    {
+        /// <summary>The data row being summed (the row of RowHandle).</summary>
+        public object Row { get; set; }
+    }
+}
+namespace DevExpress.XtraGrid.Views.Grid
+{
+    public partial class GridView
+    {
+        /// <summary>Recalculates the summaries; the stand-in's views compute none (as UpdateTotalSummary).</summary>
+        public void UpdateSummary() { }
+    }
+}
