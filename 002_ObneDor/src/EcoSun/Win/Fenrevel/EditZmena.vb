@@ -32,7 +32,7 @@ Public Class EditZmena
 
 	Private Sub InitControls()
 
-		BindXpoTextEdit(BTextEditKod, NameOf(IObneDorKonstantySkDok.Kod))
+		BindXpoTextEdit(BTextEditKod, NameOf(tZmena.Kod))
 		BindXpoLookupLinq(BLookUpEditXnoHS, "CisloNazov", GetQuery(Of tHS), "HS!", New String() {"Cislo", "Nazov", "$CisloNazov"}, 0)
 
 	End Sub
