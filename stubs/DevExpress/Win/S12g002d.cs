@@ -1,26 +1,5 @@
 // g002d: members 002's document windows use that the stand-in lacked (one small file, to keep merges apart).
 using System;
-namespace DevExpress.XtraGrid.Views.Grid
-{
-    public delegate void CellMergeEventHandler(object sender, CellMergeEventArgs e);
-    /// <summary>Asks whether two vertically adjacent cells merge (the stand-in merges no cells, so it is not raised).</summary>
-    public class CellMergeEventArgs : EventArgs
-    {
-        public CellMergeEventArgs(int rowHandle1, int rowHandle2, Columns.GridColumn column, object cellValue1, object cellValue2)
-        { RowHandle1 = rowHandle1; RowHandle2 = rowHandle2; Column = column; CellValue1 = cellValue1; CellValue2 = cellValue2; }
-        public int RowHandle1 { get; }
-        public int RowHandle2 { get; }
-        public Columns.GridColumn Column { get; }
-        public object CellValue1 { get; }
-        public object CellValue2 { get; }
-        public bool Merge { get; set; }
-        public bool Handled { get; set; }
-    }
-    public partial class GridView
-    {
-        public event CellMergeEventHandler CellMerge { add { } remove { } }
-    }
-}
 namespace DevExpress.XtraEditors
 {
     public partial class LookUpEditBase
