@@ -139,7 +139,7 @@ namespace DevExpress.XtraLayout
         public override string ToString() => Name;
     }
     public enum ImageAlignment2 { }
-    public partial class LayoutItemContainer : BaseLayoutItem { }
+    public partial class LayoutItemContainer : BaseLayoutItem { public AppearanceObject AppearanceGroup { get; } = new AppearanceObject(); }
     public partial class LayoutItem : LayoutItemContainer { }
     /// <summary>An item that shows one control (and its caption).</summary>
     public partial class LayoutControlItem : LayoutItem
@@ -187,7 +187,7 @@ namespace DevExpress.XtraLayout
     }
     public enum SplitterItemFixedStyles { None, LeftTop, RightBottom }
     /// <summary>A group of items.</summary>
-    public partial class LayoutGroup : BaseLayoutItem
+    public partial class LayoutGroup : LayoutItemContainer
     {
         public LayoutGroup() { Items = new LayoutGroupItemCollection(this); }
         public LayoutGroup(LayoutGroup parent) : this() { (parent as LayoutControlGroup)?.AddItem(this); }
@@ -196,7 +196,6 @@ namespace DevExpress.XtraLayout
         public bool GroupBordersVisible { get; set; } = true;
         public bool EnableIndentsWithoutBorders2 { get; set; }
         public DefaultBoolean EnableIndentsWithoutBorders { get; set; }
-        public AppearanceObject AppearanceGroup { get; } = new AppearanceObject();
         public AppearanceObject AppearanceTabPage2 { get; } = new AppearanceObject();
         public LayoutGroupAppearanceTabPage AppearanceTabPage { get; } = new LayoutGroupAppearanceTabPage();
         public Image CaptionImage { get => CaptionImageOptions.Image; set => CaptionImageOptions.Image = value; }

@@ -24,7 +24,7 @@ Public Class GridPrehliadky
         ' A single unit of work serves the whole form and is shared by every panel through the
         ' parent.
         Dim lUow As UnitOfWorkEcoSun = New UnitOfWorkEcoSun(Me.AplikaciaData)
-        Dim lXPCollectionSource As XPServerCollectionSourceSun = New XPServerCollectionSourceSun(lUow, GetType(tPrehliadka), tPrehliadka.PropertyNameObjectType, False)
+        Dim lXPCollectionSource As XPServerCollectionSourceSun = New XPServerCollectionSourceSun(lUow, GetType(tPrehliadka), New DevExpress.Data.Filtering.BinaryOperator("ObjectType", lUow.GetObjectType(lUow.GetClassInfo(GetType(tPrehliadka)))), False)
         ' The child panels below are bound to this panel, so it is initialized before them.
         Me.UPanelGridPrehliadkyZariadeni.InitAsParent(lXPCollectionSource, GetType(EditPrehliadka), Me.AplikaciaWin, False, False)
         Me.UPanelGridPrehliadkyZariadeni.BarButtonItemNovy.Visibility = Global.DevExpress.XtraBars.BarItemVisibility.Always
