@@ -181,7 +181,7 @@ namespace DevExpress.Spreadsheet
         public int ColumnCount { get; }
         public int BottomRowIndex => TopRowIndex + RowCount - 1;
         public int RightColumnIndex => LeftColumnIndex + ColumnCount - 1;
-        public CellValue Value => Worksheet.ValueAt(TopRowIndex, LeftColumnIndex);
+        public CellValue Value { get => Worksheet.ValueAt(TopRowIndex, LeftColumnIndex); set => NastavHodnotu(value); }
 
         // "B5" -> 0-based row 4, column 1.
         internal static (int row, int col) Parse(string a1)

@@ -86,7 +86,7 @@ Public Class EditDrahaVTZ
         BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoUmiestnenie,
                       NameOf(tUmiestnenie.Popis),
                       New XPCollectionSun(EditUnitOfWork, GetType(tUmiestnenie)),
-                      NameOf(tZariadenie.UmiestnenieObjekt) + "!",
+                      tZariadenie.Fields.UmiestnenieObjekt.PropertyName + "!",
                       NameOf(tUmiestnenie.Popis))
 
         ' The responsible-user list is limited to valid users that match the global VtzZodpovedni
@@ -106,7 +106,7 @@ Public Class EditDrahaVTZ
                       NameOf(tStavZariadenia.Nazov))
 
         BindXpoCheckEdit(SubFormZariadenieVTZ1.BCheckEditVyhovujePrevadzke,
-                         NameOf(tZariadenie.VyhovujePrevadzke))
+                         tZariadenie.Fields.VyhovujePrevadzke.PropertyName)
 
 
         InitPodrobnosti()
@@ -122,7 +122,7 @@ Public Class EditDrahaVTZ
         ' Because of this, its PageInit case is empty.
         BXtraTabPageHarmonogram.AddPanel(panelHarmonogram, LayNew)
         panelHarmonogram.InitAsChildEdit(EditObject,
-                                        NameOf(tZariadenie.DefiniciePrehliadok),
+                                        tZariadenie.Fields.DefiniciePrehliadok.PropertyName,
                                         Nothing,
                                         AplikaciaWin, True, Nothing, True)
     End Sub
@@ -285,7 +285,7 @@ Public Class EditDrahaVTZ
             Case BXtraTabPageMaterial.Name
                 ' The material grid is read-only here and uses RokPolFS as its year property.
                 Dim up As New uPanelGridMaterial With {.DC_Postfix = "material",
-                                                       .RokProperty = NameOf(tPolozkaFsGridBase.RokPolFS),
+                                                       .RokProperty = "RokPolFS",
                                                        .ZakazEdit = True
                                                        }
 
@@ -517,7 +517,7 @@ Public Class EditDrahaVTZ
     Private Sub BSimpleButtonHarmonogramPrehliadok_Click(sender As Object, e As EventArgs) Handles SubFormZariadenieVTZ1.TlacidloHarmonogramPrehliadok
         ' Uses the current Skupina and appends to DefiniciePrehliadok. Row changes in
         ' panelHarmonogram then lock or unlock the group lookup.
-        SpolocneFunkcieVtz.GenerujDefiniciePrehliadok(Me.EditObject, NameOf(tZariadenie.ZariadenieDraha), CType(Me.EditObject, tVtzZariadenieDraha).Skupina, CType(EditObject, tVtzZariadenieDraha).DefiniciePrehliadok)
+        SpolocneFunkcieVtz.GenerujDefiniciePrehliadok(Me.EditObject, "ZariadenieDraha", CType(Me.EditObject, tVtzZariadenieDraha).Skupina, CType(EditObject, tVtzZariadenieDraha).DefiniciePrehliadok)
     End Sub
 
     ''' <summary>

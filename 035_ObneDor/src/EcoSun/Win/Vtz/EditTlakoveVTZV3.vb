@@ -84,9 +84,9 @@ Public Class EditTlakoveVTZV3
         BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoZodpovedny, NameOf(tUzivatel.LoginMeno), DataSpolFun.XpColPlatniUzivatelia(EditUnitOfWork, crZodpovedni), NameOf(tZariadenie.Technik) & "!", {NameOf(tUzivatel.LoginMeno), NameOf(tUzivatel.Priezvisko), NameOf(tUzivatel.Meno)})
 
         Dim colstav As New XPCollectionSun(EditUnitOfWork, GetType(tStavZariadenia))
-        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoStav, NameOf(tStavZariadeniaBase.Nazov), colstav, NameOf(tZariadenie.Stav) & "!", {NameOf(tStavZariadeniaBase.Nazov)})
+        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoStav, NameOf(tStavZariadenia.Nazov), colstav, NameOf(tZariadenie.Stav) & "!", {NameOf(tStavZariadenia.Nazov)})
 
-        BindXpoCheckEdit(SubFormZariadenieVTZ1.BCheckEditVyhovujePrevadzke, NameOf(tZariadenie.VyhovujePrevadzke))
+        BindXpoCheckEdit(SubFormZariadenieVTZ1.BCheckEditVyhovujePrevadzke, tZariadenie.Fields.VyhovujePrevadzke.PropertyName)
 
         InitPodrobnosti()
 
@@ -115,13 +115,13 @@ Public Class EditTlakoveVTZV3
             BindXpoTextEdit(.BTextEditTypoveOznacenie, NameOf(tVtzZariadenieTlakove.TypoveOznacenie))
             BindXpoTextEdit(.BTextEditPopisZariadenia, NameOf(tVtzZariadenieTlakove.Popis))
 
-            Dim col As New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), DevExpress.Data.Filtering.CriteriaOperator.Parse(NameOf(tDruhZariadeniaBaseVtz.DruhVtz) & " = ?", EnumDruhVTZ.Tlakové))
-            BindXpoLookup(.BLookUpEditXnoDruhMerania, NameOf(tDruhMeraniaBase.Nazov), col, NameOf(tPrenosneZariadenie.DruhMerania) & "!", {NameOf(tDruhMeraniaBase.Nazov)})
+            Dim col As New XPCollectionSun(EditUnitOfWork, GetType(tDruhMerania), DevExpress.Data.Filtering.CriteriaOperator.Parse(NameOf(tDruhMerania.DruhVtz) & " = ?", EnumDruhVTZ.Tlakové))
+            BindXpoLookup(.BLookUpEditXnoDruhMerania, NameOf(tDruhMerania.Nazov), col, NameOf(tZariadenie.DruhMerania) & "!", {NameOf(tDruhMerania.Nazov)})
 
-            Dim col2 As New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), DevExpress.Data.Filtering.CriteriaOperator.Parse(NameOf(tDruhZariadeniaBaseVtz.DruhVtz) & " = ?", EnumDruhVTZ.Tlakové))
-            BindXpoLookup(.BLookUpEditXnoTechnickeParametre, NameOf(tDruhTechnickehoParametraBase.Nazov), col2, NameOf(tPrenosneZariadenie.DruhTechnickehoParametra) & "!", {NameOf(tDruhTechnickehoParametraBase.Nazov)})
+            Dim col2 As New XPCollectionSun(EditUnitOfWork, GetType(tDruhTechnickehoParametra), DevExpress.Data.Filtering.CriteriaOperator.Parse(NameOf(tDruhTechnickehoParametra.DruhVtz) & " = ?", EnumDruhVTZ.Tlakové))
+            BindXpoLookup(.BLookUpEditXnoTechnickeParametre, NameOf(tDruhTechnickehoParametra.Nazov), col2, NameOf(tZariadenie.DruhTechnickehoParametra) & "!", {NameOf(tDruhTechnickehoParametra.Nazov)})
 
-            BindXpoLookup(.BLookUpEditXnoDruhZariadenia, NameOf(tDruhZariadeniaTlakoveBase.Popis), New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaTlakove)), NameOf(tVtzZariadenieTlakove.DruhZariadeniaTlakove) & "!", {NameOf(tDruhZariadeniaTlakoveBase.Popis)})
+            BindXpoLookup(.BLookUpEditXnoDruhZariadenia, NameOf(tDruhZariadeniaTlakove.Popis), New XPCollectionSun(EditUnitOfWork, GetType(tDruhZariadeniaTlakove)), NameOf(tVtzZariadenieTlakove.DruhZariadeniaTlakove) & "!", {NameOf(tDruhZariadeniaTlakove.Popis)})
 
             BindXpoTextEdit(.BTextEditOsvedcenie, NameOf(tVtzZariadenieTlakove.Osvedcenie))
         End With
@@ -255,7 +255,7 @@ Public Class EditTlakoveVTZV3
                 uPanelGridObsluhaVTZ.InitAsChildEdit(EditObject, NameOf(tVtzZariadenieTlakove.ObsluhaZariadenia), , AplikaciaWin)
             Case BXtraTabPageMaterial.Name
                 Dim panelMaterial As New uPanelGridMaterial
-                panelMaterial.RokProperty = NameOf(tMaterial.RokPolFS)
+                panelMaterial.RokProperty = "RokPolFS"
                 panelMaterial.DC_Postfix = "material"
                 panelMaterial.ZakazEdit = True
                 page.AddPanel(panelMaterial, LayNew)
@@ -473,7 +473,7 @@ Public Class EditTlakoveVTZV3
 
         ' Inspection definitions are generated from the device's current group into its
         ' DefiniciePrehliadok.
-        SpolocneFunkcieVtz.GenerujDefiniciePrehliadok(EditObject, NameOf(eObjektVtz.ZariadenieTlakove), EditObjectZariadenie.Skupina, EditObjectZariadenie.DefiniciePrehliadok)
+        SpolocneFunkcieVtz.GenerujDefiniciePrehliadok(EditObject, "ZariadenieTlakove", EditObjectZariadenie.Skupina, EditObjectZariadenie.DefiniciePrehliadok)
     End Sub
 
     ''' <summary>

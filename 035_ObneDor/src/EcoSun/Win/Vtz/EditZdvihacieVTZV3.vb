@@ -75,10 +75,10 @@ Public Class EditZdvihacieVTZV3
         BindXpoGridLookup(SubFormZariadenieVTZ1.BGridLookUpEditXnoOrganizacia, tOrganizacia.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOrganizacia)), tZariadenie.Fields.Organizacia.PropertyName, New String() {tOrganizacia.Fields.Nazov.PropertyName, tOrganizacia.Fields.PostovaAdresa.CelaAdresa.PropertyName})
         BindXpoGridLookup(SubFormZariadenieVTZ1.BGridLookUpEditXnoPrevadzka, tPrevadzka.Fields.Nazov.PropertyName, New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tPrevadzka)), tZariadenie.Fields.Prevadzka.PropertyName, New String() {tPrevadzka.Fields.Nazov.PropertyName})
         BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoUmiestnenie, tUmiestnenie.Fields.Popis.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(tUmiestnenie)), tZariadenie.Fields.UmiestnenieObjekt.PropertyName, New String() {tUmiestnenie.Fields.Popis.PropertyName})
-        BindXpoTextEdit(SubFormZariadenieVTZ1.BCalcEditHavarijnaSluzba, tZariadenie.Fields.HavarijnaSluzba.PropertyName)
-        BindXpoTextEdit(SubFormZariadenieVTZ1.BCalcEditPausalVytahu, tZariadenie.Fields.PausalVytahu.PropertyName)
-        BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditTelefon1, tZariadenie.Fields.Telefon1.PropertyName)
-        BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditTelefon2, tZariadenie.Fields.Telefon2.PropertyName)
+        BindXpoTextEdit(SubFormZariadenieVTZ1.BCalcEditHavarijnaSluzba, NameOf(tVtzZariadenieZdvihacie.HavarijnaSluzba))
+        BindXpoTextEdit(SubFormZariadenieVTZ1.BCalcEditPausalVytahu, NameOf(tVtzZariadenieZdvihacie.PausalVytahu))
+        BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditTelefon1, NameOf(tVtzZariadenieZdvihacie.Telefon1))
+        BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditTelefon2, NameOf(tVtzZariadenieZdvihacie.Telefon2))
         Dim crit As CriteriaOperator = DataSpolfunEcoSun.DajCriteriaZodpovedni(CType(AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VtzZodpovedni)
         ' Responsible persons are limited by the criteria built from the global VtzZodpovedni
         ' setting.
@@ -142,7 +142,7 @@ Public Class EditZdvihacieVTZV3
             .BCalcEditRozpatieVylozenie.Properties.Mask.EditMask = "##0.00"
             .BCalcEditRozpatieVylozenie.Properties.Precision = 2
 
-            BindXpoLookup(.BTextEditZdvihOvladanie, "Nazov", New XPCollectionSun(EditUnitOfWork, GetType(tOvladanie)), tVtzZariadenieZdvihacie.Fields.CisOvladanie.PropertyName, New String() {tOvladanie.Fields.Kod.PropertyName, tOvladanie.Fields.Nazov.PropertyName})
+            BindXpoLookup(.BTextEditZdvihOvladanie, "Nazov", New XPCollectionSun(EditUnitOfWork, GetType(tOvladanie)), tVtzZariadenieZdvihacie.Fields.CisOvladanie.PropertyName, New String() {NameOf(tOvladanie.Kod), NameOf(tOvladanie.Nazov)})
             BindXpoLookup(.BTextEditZdvihPohon, "Nazov", New XPCollectionSun(EditUnitOfWork, GetType(tDruhPohonu)), tVtzZariadenieZdvihacie.Fields.CisDruhPohonu.PropertyName, New String() {tDruhPohonu.Fields.Kod.PropertyName, tDruhPohonu.Fields.Nazov.PropertyName})
             'Typy Viazacich prostriedkov 
             With .BImageComboBoxEditTypViazaciehoProstriedku
@@ -302,11 +302,11 @@ Public Class EditZdvihacieVTZV3
                 gr.InitAsChildEdit(EditObject, tZariadenie.Fields.ObsluhaZariadenia.PropertyName, Nothing, AplikaciaWin, True)
             Case BXtraTabPageMaterial.Name
                 Dim gr As New uPanelGridMaterial
-                gr.RokProperty = tVtzZariadenie.Fields.RokPolFS.PropertyName
+                gr.RokProperty = "RokPolFS"
                 gr.DC_Postfix = "material"
                 gr.ZakazEdit = True
                 page.AddPanel(gr, LayNew)
-                gr.InitAsChildEdit(EditObject, tVtzZariadenie.Fields.PolFS.PropertyName, Nothing, AplikaciaWin, True)
+                gr.InitAsChildEdit(EditObject, "PolFS", Nothing, AplikaciaWin, True)
             Case BXtraTabPagePripojeneZariadenia.Name
                 ' Same instance that InitPripojeneZariadeniaV3 bound at construction; only
                 ' placement happens here.

@@ -64,7 +64,7 @@ Public Class EditDrahaVTZV3
                             "CisVyrobca!",
                             SpolFunES.GetStlpceOrganizacia(AplikaciaData), 750)
         BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditVyrobneCislo, NameOf(dataSelneRix.tZariadenie.SerioveCislo))
-        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, NameOf(dataSelneRix.tZariadenie.SkupinaKod),
+        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoSkupinaDruh, NameOf(dataSelneRix.tSkupinaVtz.SkupinaKod),
                    New fw.Data.XPCollectionSun(EditUnitOfWork, GetType(dataSelneRix.tSkupinaVtz), DevExpress.Data.Filtering.CriteriaOperator.Parse("DruhVtz = ?", dataSelneRix.EnumDruhVTZ.Dráha)), "Skupina!",
                    {NameOf(dataSelneRix.tSkupinaVtz.SkupinaKod), NameOf(dataSelneRix.tSkupinaVtz.SkupinaNazov)})
         BindXpoDateEdit(SubFormZariadenieVTZ1.BDateEditDatumZaradenia, NameOf(dataSelneRix.tZariadenie.DatumZaradenia))
@@ -80,20 +80,20 @@ Public Class EditDrahaVTZV3
         Dim CriteriaEditOrg As DevExpress.Data.Filtering.CriteriaOperator
         ' The responsible-technician list holds only valid users matching the criteria built from
         ' the global VtzZodpovedni setting.
-        CriteriaEditOrg = dataSelneRix.DataSpolfunSelneRix.DajCriteriaZodpovedni(CType(AplikaciaData, dataSelneRix.AplikaciaDataSelnerix).Nastavenia.Global.VtzZodpovedni)
-        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoZodpovedny, NameOf(dataSelneRix.tUzivatelBase.LoginMeno),
+        CriteriaEditOrg = dataSelneRix.DataSpolfunEcoSun.DajCriteriaZodpovedni(CType(AplikaciaData, dataSelneRix.AplikaciaDataEcosun).Nastavenia.Global.VtzZodpovedni)
+        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoZodpovedny, NameOf(fw.Data.tUzivatelBase.LoginMeno),
                                        fw.Data.DataSpolFun.XpColPlatniUzivatelia(EditUnitOfWork, CriteriaEditOrg),
-                                        "Technik!", {NameOf(dataSelneRix.tUzivatel.LoginMeno),
-                                                     NameOf(dataSelneRix.tUzivatel.Priezvisko),
-                                                     NameOf(dataSelneRix.tUzivatel.Meno)})
+                                        "Technik!", {NameOf(fw.Data.tUzivatel.LoginMeno),
+                                                     NameOf(fw.Data.tUzivatel.Priezvisko),
+                                                     NameOf(fw.Data.tUzivatel.Meno)})
         BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoStav, NameOf(dataSelneRix.tStavZariadenia.Nazov),
                        New fw.Data.XPCollectionSun(EditUnitOfWork, GetType(dataSelneRix.tStavZariadenia)), "Stav!",
                        {NameOf(dataSelneRix.tStavZariadenia.Nazov)})
-        BindXpoCheckEdit(SubFormZariadenieVTZ1.BCheckEditVyhovujePrevadzke, NameOf(dataSelneRix.tZariadenie.VyhovujePrevadzke))
+        BindXpoCheckEdit(SubFormZariadenieVTZ1.BCheckEditVyhovujePrevadzke, dataSelneRix.tZariadenie.Fields.VyhovujePrevadzke.PropertyName)
         ' The schedule panel is created with the form and attached here rather than in PageInit.
         ' Its ZmenaRiadkovGridu event has to be live before the tab is ever opened.
         BXtraTabPageHarmonogram.AddPanel(panelHarmonogram, LayNew)
-        panelHarmonogram.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tZariadenie.DefiniciePrehliadok), Nothing, AplikaciaWin)
+        panelHarmonogram.InitAsChildEdit(EditObject, dataSelneRix.tZariadenie.Fields.DefiniciePrehliadok.PropertyName, Nothing, AplikaciaWin)
     End Sub
     ''' <summary>
     ''' Builds the content of a tab page when that page raises PageInit. Each case creates its own
@@ -108,7 +108,7 @@ Public Class EditDrahaVTZV3
                 page.AddPanel(Panel, LayNew)
                 ' Only the inspections grid is given an edit form type for its rows; the other
                 ' grids pass Nothing.
-                Panel.InitAsChildEdit(EditObject, NameOf(dataSelneRix.tZariadenie.Prehliadky), GetType(EditPrehliadkaVTZV3), AplikaciaWin)
+                Panel.InitAsChildEdit(EditObject, dataSelneRix.tZariadenie.Fields.Prehliadky.PropertyName, GetType(EditPrehliadkaVTZV3), AplikaciaWin)
             Case BXtraTabPagePoruchy.Name
                 Dim Panel As New uPanelGridPorucha
                 page.AddPanel(Panel, LayNew)
@@ -297,7 +297,7 @@ Public Class EditDrahaVTZV3
         Call SetFormText()
         ' Proposes an evidence number only when Dalveria is set, an organization is chosen and the
         ' evidence number is still empty, so a number the user typed is never overwritten.
-        If CType(AplikaciaData, dataSelneRix.AplikaciaDataSelnerix).SpolocneAppData.Dalveria Then
+        If CType(AplikaciaData, dataSelneRix.AplikaciaDataEcosun).SpolocneAppData.Dalveria Then
             If fw.Data.DataSpolFun.MaHodnotu(SubFormZariadenieVTZ1.BGridLookUpEditXnoOrganizacia.EditValue) Then
                 If fw.Data.DataSpolFun.MaHodnotu(SubFormZariadenieVTZ1.BTextEditEANEvidencneCislo.EditValue) = False Then
                     Dim Organizacia As dataSelneRix.tOrganizacia

@@ -57,30 +57,30 @@ Public Class EditElektrickeVTZ
         BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditVyrobneCislo, tZariadenieBase.Fields.SerioveCislo.PropertyName)
         SubFormZariadenieVTZ1.BImageComboBoxEditDruhElektrickehoZariadenia.SetParams(Me, tVtzZariadenieElektricke.Fields.TypZariadeniaElektricke.PropertyName, GetType(EnumTypCiselnika), False)
         BindXpoDateEdit(SubFormZariadenieVTZ1.BDateEditDatumZaradenia, tZariadenieBase.Fields.DatumZaradenia.PropertyName)
-        BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditPrevadzkovatel, tZariadenieBase.Fields.Prevadzkovatel.PropertyName)
-        BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditInventarneCislo, tZariadenieBase.Fields.InventarneCislo.PropertyName)
+        BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditPrevadzkovatel, "Prevadzkovatel")
+        BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditInventarneCislo, "InventarneCislo")
         BindXpoTextEdit(SubFormZariadenieVTZ1.BTextEditUmiestnenieText, tZariadenie.Fields.UmiestnenieText.PropertyName)
 
-        BindXpoGridLookup(SubFormZariadenieVTZ1.BGridLookUpEditXnoOrganizacia, tAObjektBase.Fields.Nazov.PropertyName,
+        BindXpoGridLookup(SubFormZariadenieVTZ1.BGridLookUpEditXnoOrganizacia, "Nazov",
                                                        New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tOrganizacia)),
                           "Organizacia!",
                           New String() {tOrganizacia.Fields.Nazov.PropertyName,
                         tOrganizacia.Fields.PostovaAdresa.CelaAdresa.PropertyName}, 0)
-        BindXpoGridLookup(SubFormZariadenieVTZ1.BGridLookUpEditXnoPrevadzka, tAObjektBase.Fields.Nazov.PropertyName,
+        BindXpoGridLookup(SubFormZariadenieVTZ1.BGridLookUpEditXnoPrevadzka, "Nazov",
                                                        New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tPrevadzka)),
                           "Prevadzka!",
                           New String() {tPrevadzka.Fields.Nazov.PropertyName}, 0)
-        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoUmiestnenie, tAObjektBase.Fields.Popis.PropertyName,
+        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoUmiestnenie, "Popis",
                                                    New XPCollectionSun(EditUnitOfWork, GetType(tUmiestnenie)),
                       "UmiestnenieObjekt!",
                       New String() {tUmiestnenie.Fields.Popis.PropertyName})
         ' Responsible users are restricted by the global VtzZodpovedni setting.
         Dim crit As CriteriaOperator = DataSpolfunSelneRix.DajCriteriaZodpovedni(CType(AplikaciaData, AplikaciaDataSelnerix).Nastavenia.Global.VtzZodpovedni)
         BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoZodpovedny, tUzivatel.Fields.LoginMeno.PropertyName,
-                                                   XpColPlatniUzivatelia(EditUnitOfWork, crit),
+                                                   DataSpolFun.XpColPlatniUzivatelia(EditUnitOfWork, crit),
                       "Technik!",
                       New String() {tUzivatel.Fields.LoginMeno.PropertyName, tUzivatel.Fields.Priezvisko.PropertyName, tUzivatel.Fields.Meno.PropertyName})
-        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoStav, tAObjektBase.Fields.Nazov.PropertyName,
+        BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoStav, "Nazov",
                                                    New XPCollectionSun(EditUnitOfWork, GetType(tStavZariadenia)),
                       "Stav!",
                       New String() {tStavZariadenia.Fields.Nazov.PropertyName})
@@ -103,7 +103,7 @@ Public Class EditElektrickeVTZ
         BindXpoTextEdit(SubFormPodrobnosti1.BTextEditVyrobca, tZariadenieBase.Fields.Vyrobca.PropertyName)
         BindXpoTextEdit(SubFormPodrobnosti1.BTextEditTypoveOznacenie, tZariadenieBase.Fields.TypoveOznacenie.PropertyName)
         BindXpoTextEdit(SubFormPodrobnosti1.BTextEditPopisZariadenia, tZariadenieBase.Fields.Popis.PropertyName)
-        SubFormPodrobnosti1.BImageComboBoxEditPrivod.SetParams(Me, tZariadenieBase.Fields.Privod.PropertyName, GetType(enumPrivod), False)
+        SubFormPodrobnosti1.BImageComboBoxEditPrivod.SetParams(Me, tVtzZariadenieElektricke.Fields.Privod.PropertyName, GetType(enumPrivod), False)
     End Sub
 
     ''' <summary>

@@ -69,7 +69,7 @@ Public Class EditTlakoveVTZ
         BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoUmiestnenie, "Popis", New XPCollectionSun(Me.EditUnitOfWork, GetType(tUmiestnenie)), "UmiestnenieObjekt!", New String() {"Popis"})
         BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoZodpovedny, "LoginMeno", DataSpolFun.XpColPlatniUzivatelia(Me.EditUnitOfWork, DataSpolfunSelneRix.DajCriteriaZodpovedni(CType(Me.AplikaciaData, AplikaciaDataSelnerix).Nastavenia.Global.VtzZodpovedni)), "Technik!", New String() {"LoginMeno", "Priezvisko", "Meno"})
         BindXpoLookup(SubFormZariadenieVTZ1.BLookUpEditXnoStav, "Nazov", New XPCollectionSun(Me.EditUnitOfWork, GetType(tStavZariadenia)), "Stav!", New String() {"Nazov"})
-        BindXpoCheckEdit(SubFormZariadenieVTZ1.BCheckEditVyhovujePrevadzke, NameOf(tZariadenie.VyhovujePrevadzke))
+        BindXpoCheckEdit(SubFormZariadenieVTZ1.BCheckEditVyhovujePrevadzke, tZariadenie.Fields.VyhovujePrevadzke.PropertyName)
 
 
         InitPodrobnosti()
@@ -190,7 +190,7 @@ Public Class EditTlakoveVTZ
                 prehliadky.Name = "uPanelGridPrehliadky_Polozky"
                 prehliadky.DC_Postfix = "Polozky"
                 page.AddPanel(prehliadky, LayNew)
-                prehliadky.InitAsChildEdit(EditObject, NameOf(tVtzZariadenieBase.Prehliadky), Nothing, AplikaciaWin, True, Nothing, True)
+                prehliadky.InitAsChildEdit(EditObject, tZariadenie.Fields.Prehliadky.PropertyName, Nothing, AplikaciaWin, True, Nothing, True)
             Case BXtraTabPagePoruchy.Name
                 Dim odporuchy = New uPanelGridPorucha
                 page.AddPanel(odporuchy, LayNew)

@@ -18,9 +18,9 @@ Public Class GridNezaradeneVTZV3
         ' The grid panel gets a different name in each record-keeping mode, and this must come
         ' after InitializeComponent, which sets the designer name. In any other mode the designer
         ' name stays.
-        If DirectCast(AplikaciaData, Data.AplikaciaDataSelnerix).Nastavenia.Global.SposobEvidencie = Data.VTZSpravovanieMode.PodlaPrevadzky Then
+        If DirectCast(AplikaciaData, AplikaciaDataSelnerix).Nastavenia.Global.SposobEvidencie = Global.ObneDor.EcoSun.Win.Vtz.enumSposobEvidencie.PodlaPrevadzky Then
             UPanelGridZariadenieNezaradene.Name = "UPanelGridZariadenieNezaradene_PodlaPrevadzky"
-        ElseIf DirectCast(AplikaciaData, Data.AplikaciaDataSelnerix).Nastavenia.Global.SposobEvidencie = Data.VTZSpravovanieMode.Zakladne Then
+        ElseIf DirectCast(AplikaciaData, AplikaciaDataSelnerix).Nastavenia.Global.SposobEvidencie = Global.ObneDor.EcoSun.Win.Vtz.enumSposobEvidencie.Zakladne Then
             UPanelGridZariadenieNezaradene.Name = "UPanelGridZariadenieNezaradene_Zakladne"
         End If
     End Sub
@@ -37,13 +37,13 @@ Public Class GridNezaradeneVTZV3
     End Sub
 
     Private Sub GridNezaradeneVTZ_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Dim uow As New Data.UnitOfWorkSelneRix(AplikaciaData)
+        Dim uow As New UnitOfWorkSelneRix(AplikaciaData)
 
         ' The mode's postfix is set before InitAsParent is called. In any other mode the
         ' designer's empty postfix stays.
-        If DirectCast(AplikaciaData, Data.AplikaciaDataSelnerix).Nastavenia.Global.SposobEvidencie = Data.VTZSpravovanieMode.PodlaPrevadzky Then
+        If DirectCast(AplikaciaData, AplikaciaDataSelnerix).Nastavenia.Global.SposobEvidencie = Global.ObneDor.EcoSun.Win.Vtz.enumSposobEvidencie.PodlaPrevadzky Then
             UPanelGridZariadenieNezaradene.DC_Postfix = "PodlaPrevadzky"
-        ElseIf DirectCast(AplikaciaData, Data.AplikaciaDataSelnerix).Nastavenia.Global.SposobEvidencie = Data.VTZSpravovanieMode.Zakladne Then
+        ElseIf DirectCast(AplikaciaData, AplikaciaDataSelnerix).Nastavenia.Global.SposobEvidencie = Global.ObneDor.EcoSun.Win.Vtz.enumSposobEvidencie.Zakladne Then
             UPanelGridZariadenieNezaradene.DC_Postfix = "Zakladne"
         End If
 

@@ -44,14 +44,14 @@ Public Class TechParamHydrantV3
       SpolFun.BindXpoLookup(
          lookUpEditXnoObject:=BLookUpEditXnoZodpovedny,
          displayMember:="LoginMeno",
-         theDataSource:=New XPCollectionSun(session:=uow, objClass:=GetType(tUzivatel)),
+         theDataSource:=New XPCollectionSun(uow, GetType(tUzivatel)),
          prvaPolozkaLookupu:="Technik!",
          pribrate:={"LoginMeno", "Priezvisko", "Meno"})
 
       SpolFun.BindXpoLookup(
          lookUpEditXnoObject:=BLookUpEditXnoStav,
          displayMember:="Nazov",
-         theDataSource:=New XPCollectionSun(session:=uow, objClass:=GetType(tStavZariadenia)),
+         theDataSource:=New XPCollectionSun(uow, GetType(tStavZariadenia)),
          prvaPolozkaLookupu:="Stav!",
          pribrate:={"Nazov"})
 
@@ -82,8 +82,8 @@ Public Class TechParamHydrantV3
       BindGridLookupByOid(BLookUpEditXnoZodpovedny, zariadenie?.Technik)
       BindGridLookupByOid(BLookUpEditXnoStav, zariadenie?.Stav)
 
-      BindGridControl(BTextEditPopis, NameOf(tVtzZariadenie.PopisStavu), zariadenie)
-      BindGridControl(BCheckEditSchopnost, NameOf(tVtzZariadenie.VyhovujePrevadzke), zariadenie)
+      BindGridControl(BTextEditPopis, NameOf(tVtzZariadenieHydrant.PopisStavu), zariadenie)
+      BindGridControl(BCheckEditSchopnost, NameOf(tVtzZariadenieHydrant.VyhovujePrevadzke), zariadenie)
       BindGridControl(BTextEditHadicaTyp, NameOf(tVtzZariadenieHydrant.HadicaTyp), zariadenie)
       BindGridControl(BTextEditHadicaRokVyroby, NameOf(tVtzZariadenieHydrant.HadicaRokVyroby), zariadenie)
       BindGridControl(BTextEditHadicaDlzka, NameOf(tVtzZariadenieHydrant.HadicaDlzka), zariadenie)
