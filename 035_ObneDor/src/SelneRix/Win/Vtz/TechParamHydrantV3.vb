@@ -42,18 +42,18 @@ Public Class TechParamHydrantV3
 
       'nastavím XNO lookupy
       SpolFun.BindXpoLookup(
-         lookUpEditXnoObject:=BLookUpEditXnoZodpovedny,
-         displayMember:="LoginMeno",
-         theDataSource:=New XPCollectionSun(uow, GetType(tUzivatel)),
-         prvaPolozkaLookupu:="Technik!",
-         pribrate:={"LoginMeno", "Priezvisko", "Meno"})
+         BLookUpEditXnoZodpovedny,
+         "LoginMeno",
+         New XPCollectionSun(uow, GetType(tUzivatel)),
+         "Technik!",
+         {"LoginMeno", "Priezvisko", "Meno"})
 
       SpolFun.BindXpoLookup(
-         lookUpEditXnoObject:=BLookUpEditXnoStav,
-         displayMember:="Nazov",
-         theDataSource:=New XPCollectionSun(uow, GetType(tStavZariadenia)),
-         prvaPolozkaLookupu:="Stav!",
-         pribrate:={"Nazov"})
+         BLookUpEditXnoStav,
+         "Nazov",
+         New XPCollectionSun(uow, GetType(tStavZariadenia)),
+         "Stav!",
+         {"Nazov"})
 
       'ValueMember na Oid lebo použijú tento lookup pre update príslusného objektu a cez EditValueObject zadajú hodnotu.
       CType(BLookUpEditXnoZodpovedny.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).ValueMember = "Oid"
