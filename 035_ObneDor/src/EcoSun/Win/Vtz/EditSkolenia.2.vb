@@ -126,14 +126,14 @@ Partial Public Class EditSkolenia
             Me.ObjektEditSkolenia.CelyDen = Me.controller.AllDay
 
             '' ulozime pripomienku a opakovanie
-            Dim persPripomienkaHelper = DevExpress.XtraScheduler.Xml.ReminderCollectionXmlPersistenceHelper.CreateSaveInstance(controller.EditedAppointmentCopy)
+            Dim persPripomienkaHelper = DevExpress.XtraScheduler.ReminderCollectionXmlPersistenceHelper.CreateSaveInstance(controller.EditedAppointmentCopy)
             Dim pripomienkaXml As String = persPripomienkaHelper.ToXml()
 
             '' serializujeme Opakovanie, len ak je nenulove
             Dim opakovanieXml As String = String.Empty
             Dim recurrent As RecurrenceInfo = CType(controller.EditedAppointmentCopy.RecurrenceInfo, RecurrenceInfo)
             If recurrent IsNot Nothing Then
-                Dim persOpakovanieHelper = New DevExpress.XtraScheduler.Xml.RecurrenceInfoXmlPersistenceHelper(recurrent)
+                Dim persOpakovanieHelper = New DevExpress.XtraScheduler.RecurrenceInfoXmlPersistenceHelper(recurrent)
                 opakovanieXml = persOpakovanieHelper.ToXml()
             End If
 
@@ -296,7 +296,7 @@ Partial Public Class EditSkolenia
         Dim vysledok As Boolean = False
 
         If Me.ObjektEditSkolenia.Zadal IsNot Nothing And Me.ObjektEditSkolenia.Zodpovedny IsNot Nothing Then
-            If CType(Me.ObjektEditSkolenia.Zadal, PersistentBase).Equals(CType(Me.ObjektEditSkolenia.Zodpovedny, PersistentBase)) Then
+            If CType(Me.ObjektEditSkolenia.Zadal, DevExpress.Xpo.PersistentBase).Equals(CType(Me.ObjektEditSkolenia.Zodpovedny, DevExpress.Xpo.PersistentBase)) Then
                 vysledok = True
             End If
 
@@ -350,7 +350,7 @@ Partial Public Class EditSkolenia
         ' Otherwise control stays Nothing until the calendar box is checked.
         Me.SchodzkaHelper = CType(Me.EDP.PomocnyObjekt, PomocnyObjektScheduler)
         If Me.SchodzkaHelper IsNot Nothing Then
-            Kalendar = eKalendar.AktivitaVDiari
+            Kalendar = eKalendar.Kalendar
 
             If Me.EditMod = ObneDor.Fw.Win.EditMod.Pridat Then
                 CreateSchedulerControlFromHelper()
@@ -395,7 +395,7 @@ Partial Public Class EditSkolenia
 
         ' Kalendar must be set before UpdateForm, which loads stored reminder and recurrence XML
         ' only in UlohaVKalendari mode.
-        Me.Kalendar = eKalendar.UlohaVKalendari
+        Me.Kalendar = eKalendar.Formular
         ' create and initialize the scheduler control and form controller
         CreateSchedulerControl()
         InitKalendarStorages()
@@ -419,8 +419,8 @@ Partial Public Class EditSkolenia
 
                 ' Stored XML is loaded only for an existing record, so a new record starts with
                 ' the controller's defaults.
-                If EditMod = ObneDor.Fw.Win.EditMod.Existujuci And Kalendar = eKalendar.UlohaVKalendari Then
-                    Dim persPripomienkaHelper = DevExpress.XtraScheduler.Xml.ReminderCollectionXmlPersistenceHelper.CreateSaveInstance(controller.EditedAppointmentCopy)
+                If EditMod = ObneDor.Fw.Win.EditMod.Existujuci And Kalendar = eKalendar.Formular Then
+                    Dim persPripomienkaHelper = DevExpress.XtraScheduler.ReminderCollectionXmlPersistenceHelper.CreateSaveInstance(controller.EditedAppointmentCopy)
                     persPripomienkaHelper.FromXml(ObjektEditSkolenia.Pripomienka)
 
                     If controller.EditedAppointmentCopy.RecurrenceInfo IsNot Nothing Then

@@ -46,7 +46,7 @@ Partial Public Class EditSkolenia
 
         ' In calendar mode a new record takes its start and end from the appointment the helper
         ' carries. It is also flagged for the calendar so it shows there.
-        If Kalendar = eKalendar.Sun Then
+        If Kalendar = eKalendar.Kalendar Then
             InitKalendarStorages()
             If EditMod = Fw.Win.EditMod.pridavaNovy Then
                 ObjektEditSkolenia.Termin = Me.SchodzkaHelper.apt.Start
@@ -69,7 +69,7 @@ Partial Public Class EditSkolenia
 
     Private Sub EditSkolenia_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Bindings are set up only at run time, not in the designer.
-        If Not Base.Systemove.IsDesignMode Then
+        If Not Fw.Base.Systemove.IsDesignMode Then
             InitProperties()
         End If
 
@@ -104,7 +104,7 @@ Partial Public Class EditSkolenia
 
         BindXpoLookup(BLookUpEditXnoOpakovaneSkolenie, ObneDor.EcoSun.Data.tCisDefiniciaSkolenia.Fields.Nazov.PropertyName, New XPCollectionSun(EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tCisDefiniciaSkolenia)), ObneDor.EcoSun.Data.tSkolenia.Fields.OpakovaneSkolenie.PropertyName + "!", New String() {ObneDor.EcoSun.Data.tCisDefiniciaSkolenia.Fields.Nazov.PropertyName, ObneDor.EcoSun.Data.tCisDefiniciaSkolenia.Fields.Skratka.PropertyName})
 
-        BindXpoLookup(BLookUpEditXnoZodpovedny, Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName, XpColPlatniUzivatelia(Me.EditUnitOfWork, Nothing), ObneDor.EcoSun.Data.tSkolenia.Fields.Zodpovedny.PropertyName + "!", New String() {Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName})
+        BindXpoLookup(BLookUpEditXnoZodpovedny, Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName, DataSpolFun.XpColPlatniUzivatelia(Me.EditUnitOfWork, Nothing), ObneDor.EcoSun.Data.tSkolenia.Fields.Zodpovedny.PropertyName + "!", New String() {Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName})
         BindXpoDateEdit(BDateEditVyberDatumDo, ObneDor.EcoSun.Data.tSkolenia.Fields.DatumVyberuDo.PropertyName)
         BindXpoCheckEdit(BCheckEditDokoncene, Data.tSkolenia.Fields.Dokoncene.PropertyName)
         BindXpoDateEdit(BDateEditDatumSkolenia, ObneDor.EcoSun.Data.tSkolenia.Fields.Datum.PropertyName)
@@ -122,7 +122,7 @@ Partial Public Class EditSkolenia
 
         BindXpoTextEdit(BTextEditMiesto, ObneDor.EcoSun.Data.tSkolenia.Fields.Miesto.PropertyName)
 
-        BindXpoLookup(BLookUpEditXnoZodpovednyKalendar, Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName, XpColPlatniUzivatelia(Me.EditUnitOfWork, Nothing), ObneDor.EcoSun.Data.tSkolenia.Fields.Zodpovedny.PropertyName + "!", New String() {Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName})
+        BindXpoLookup(BLookUpEditXnoZodpovednyKalendar, Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName, DataSpolFun.XpColPlatniUzivatelia(Me.EditUnitOfWork, Nothing), ObneDor.EcoSun.Data.tSkolenia.Fields.Zodpovedny.PropertyName + "!", New String() {Fw.Data.tUzivatel.Fields.LoginMeno.PropertyName})
         BindXpoCheckEdit(BCheckEditCelodenna, ObneDor.EcoSun.Data.tSkolenia.Fields.CelyDen.PropertyName)
 
         BindXpoCheckEdit(Me.BCheckEditPripomienka, ObneDor.EcoSun.Data.tSkolenia.Fields.JePripomienka.PropertyName)
@@ -294,7 +294,7 @@ Partial Public Class EditSkolenia
 
         ' The all-day flag is copied only for a new record in calendar mode. Start and end are
         ' taken again from the appointment only when it is all-day.
-        If Me.Kalendar = eKalendar.Sun And Me.EditMod = EditMod.pridavaNovy Then
+        If Me.Kalendar = eKalendar.Kalendar And Me.EditMod = EditMod.pridavaNovy Then
             Me.BCheckEditCelodenna.EditValue = Me.SchodzkaHelper.apt.AllDay
             If Me.SchodzkaHelper.apt.AllDay = True Then
                 ObjektEditSkolenia.Termin = Me.SchodzkaHelper.apt.Start
