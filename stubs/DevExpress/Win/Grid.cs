@@ -185,7 +185,7 @@ namespace DevExpress.XtraGrid
             {
                 if (mainView == value) return;
                 mainView = value;
-                if (value != null) { value.SetGridControl(this); if (!ViewCollection.Contains(value)) ViewCollection.Add(value); value.OnDataSourceSet(); }
+                if (value != null) { value.SetGridControl(this); if (!ViewCollection.Contains(value)) ViewCollection.Add(value); if (dataSource != null) value.OnDataSourceSet(); }
             }
         }
         public BaseView DefaultView => MainView;
