@@ -309,7 +309,14 @@ namespace DevExpress.Data.Filtering
                 case K.Ident:
                     {
                         pos++;
-                        if (Cur.Kind == K.LPar) return ParseFunction(t.Text);
+                        if (Cur.Kind == K.LPar)
+                        {
+                            // Collection.Count() / Collection.Sum(expr) written without brackets
+                            var dot = t.Text.LastIndexOf('.'); Aggregate ag;
+                            if (dot > 0 && Enum.TryParse(t.Text.Substring(dot + 1), true, out ag) && ag != Aggregate.Custom)
+                            { pos++; CriteriaOperator e = null; if (Cur.Kind != K.RPar) e = ParseOr(); Expect(K.RPar); return MakeAggregate(new OperandProperty(t.Text.Substring(0, dot)), e, ag, null); }
+                            return ParseFunction(t.Text);
+                        }
                         switch (t.Text.ToLowerInvariant())
                         {
                             case "true": return new ConstantValue(true);
