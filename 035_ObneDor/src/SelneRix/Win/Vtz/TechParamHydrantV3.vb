@@ -42,18 +42,18 @@ Public Class TechParamHydrantV3
 
       'nastavím XNO lookupy
       SpolFun.BindXpoLookup(
-         lookUpEditXnoObject:=BLookUpEditXnoZodpovedny,
-         displayMember:="LoginMeno",
-         theDataSource:=New XPCollectionSun(session:=uow, objClass:=GetType(tUzivatel)),
-         prvaPolozkaLookupu:="Technik!",
-         pribrate:={"LoginMeno", "Priezvisko", "Meno"})
+         BLookUpEditXnoZodpovedny,
+         "LoginMeno",
+         New XPCollectionSun(uow, GetType(tUzivatel)),
+         "Technik!",
+         {"LoginMeno", "Priezvisko", "Meno"})
 
       SpolFun.BindXpoLookup(
-         lookUpEditXnoObject:=BLookUpEditXnoStav,
-         displayMember:="Nazov",
-         theDataSource:=New XPCollectionSun(session:=uow, objClass:=GetType(tStavZariadenia)),
-         prvaPolozkaLookupu:="Stav!",
-         pribrate:={"Nazov"})
+         BLookUpEditXnoStav,
+         "Nazov",
+         New XPCollectionSun(uow, GetType(tStavZariadenia)),
+         "Stav!",
+         {"Nazov"})
 
       'ValueMember na Oid lebo použijú tento lookup pre update príslusného objektu a cez EditValueObject zadajú hodnotu.
       CType(BLookUpEditXnoZodpovedny.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).ValueMember = "Oid"
@@ -82,8 +82,8 @@ Public Class TechParamHydrantV3
       BindGridLookupByOid(BLookUpEditXnoZodpovedny, zariadenie?.Technik)
       BindGridLookupByOid(BLookUpEditXnoStav, zariadenie?.Stav)
 
-      BindGridControl(BTextEditPopis, NameOf(tVtzZariadenie.PopisStavu), zariadenie)
-      BindGridControl(BCheckEditSchopnost, NameOf(tVtzZariadenie.VyhovujePrevadzke), zariadenie)
+      BindGridControl(BTextEditPopis, NameOf(tVtzZariadenieHydrant.PopisStavu), zariadenie)
+      BindGridControl(BCheckEditSchopnost, NameOf(tVtzZariadenieHydrant.VyhovujePrevadzke), zariadenie)
       BindGridControl(BTextEditHadicaTyp, NameOf(tVtzZariadenieHydrant.HadicaTyp), zariadenie)
       BindGridControl(BTextEditHadicaRokVyroby, NameOf(tVtzZariadenieHydrant.HadicaRokVyroby), zariadenie)
       BindGridControl(BTextEditHadicaDlzka, NameOf(tVtzZariadenieHydrant.HadicaDlzka), zariadenie)
