@@ -36,7 +36,7 @@ namespace DevExpress.XtraLayout.Utils
 namespace DevExpress.XtraLayout
 {
     public enum SizeConstraintsType { Default, Custom, SupportHorzAlignment, SupportVertAlignment }
-    public enum TextAlignModeItem { UseParentOptions, AutoSize, CustomSize, AutoSizeInLayoutControl, AlignLocal }
+    public enum TextAlignModeItem { UseParentOptions, AutoSize, CustomSize, AutoSizeInLayoutControl, AlignLocal, AlignWithControl }
     public enum TextAlignModeGroup { UseParentOptions, AlignLocal, AlignWithChildren, AutoSize }
     public enum AutoAlignMode { AlignLocal, AlignGlobal, AutoSize }
     public enum ContentAlignment2 { }
@@ -187,7 +187,7 @@ namespace DevExpress.XtraLayout
     }
     public enum SplitterItemFixedStyles { None, LeftTop, RightBottom }
     /// <summary>A group of items.</summary>
-    public partial class LayoutGroup : BaseLayoutItem
+    public partial class LayoutGroup : LayoutItemContainer
     {
         public LayoutGroup() { Items = new LayoutGroupItemCollection(this); }
         public LayoutGroup(LayoutGroup parent) : this() { (parent as LayoutControlGroup)?.AddItem(this); }
@@ -196,7 +196,6 @@ namespace DevExpress.XtraLayout
         public bool GroupBordersVisible { get; set; } = true;
         public bool EnableIndentsWithoutBorders2 { get; set; }
         public DefaultBoolean EnableIndentsWithoutBorders { get; set; }
-        public AppearanceObject AppearanceGroup { get; } = new AppearanceObject();
         public AppearanceObject AppearanceTabPage2 { get; } = new AppearanceObject();
         public LayoutGroupAppearanceTabPage AppearanceTabPage { get; } = new LayoutGroupAppearanceTabPage();
         public Image CaptionImage { get => CaptionImageOptions.Image; set => CaptionImageOptions.Image = value; }

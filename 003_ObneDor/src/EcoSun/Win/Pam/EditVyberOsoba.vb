@@ -46,7 +46,7 @@ Public Class EditVyberOsoba
     Dim Vlastny = CType(EditUnitOfWork.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
     SpolFun.BindXpoLookup(bLookUpOsoba, "CeleMenoBezFunkcie", New XPCollectionSun(EditUnitOfWork, GetType(tOsoba),
                                                                                   CriteriaOperator.Parse($"{ NameOf(tOsoba.Organizacia) }.{NameOf(Vlastny.Oid)}=? And ObjectType=?",
-                                                                                                         Vlastny.Oid, ObjTypeOsoba)), NameOf(tOsoba.Osoba) & "!", New String() {NameOf(tOsoba.CeleMenoBezFunkcie)})
+                                                                                                         Vlastny.Oid, ObjTypeOsoba)), "Osoba!", New String() {NameOf(tOsoba.CeleMenoBezFunkcie)})
 
   End Sub
 

@@ -29,7 +29,7 @@ Friend NotInheritable Class PamHsUzivatelFilter
             Return in_Criteria
         End If
 
-        Dim criteriaHs As CriteriaOperator = CriteriaOperator.Parse($"Parametre.{NameOf(tPamKmenParametre.HS)}.{NameOf(Fw.Data.XPObjectBase.Oid)}=?", hsOid.Value)
+        Dim criteriaHs As CriteriaOperator = CriteriaOperator.Parse($"Parametre.{NameOf(tPamPracovnyPomerParametre.HS)}.{NameOf(Fw.Data.XPObjectBase.Oid)}=?", hsOid.Value)
         ' A master record qualifies when any of its employment relations has the user's HS.
         Dim contains As New ContainsOperator("PracovnePomery", criteriaHs)
         Return Spoj(in_Criteria, contains)
