@@ -12,4 +12,6 @@ Public Enum eWfsStavZaznamu
     ' Names WfsHelper uses: not sent to approval yet / sent to approval.
     Nastaveny = Žiadny
     PosleNaSchvalenie = Prebieha
+    ' 003 GridPamZiadanka's name: approved.
+    Schvaleny = Schválené
 End Enum

@@ -464,7 +464,6 @@ namespace DevExpress.XtraEditors.Repository
         }
     }
     public partial class CheckBoxOptions { public CheckBoxStyle Style { get; set; } public object SvgImageSize { get; set; } }
-    public enum CheckBoxStyle { Default, CheckBox, Radio, SvgCheckBox1, SvgToggle1, SvgStar1, SvgHeart1, SvgFlag1, SvgLock1, SvgThumb1, SvgRadio1, SvgRadio2, SvgCheckBox2, Custom, SvgYesNo }
     public partial class RepositoryItemPictureEdit : RepositoryItem
     {
         public PictureSizeMode SizeMode { get; set; }

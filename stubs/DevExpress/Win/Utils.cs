@@ -17,7 +17,7 @@ namespace DevExpress.Utils
     public enum HKeyPrefix { Default, None, Show, Hide }
     public enum FormatType { None, Numeric, DateTime, Custom }
     public enum Locations { Default, Left, Right, Top, Bottom }
-    public enum ToolTipIconType { None, Application, Asterisk, Error, Exclamation, Hand, Information, Question, Warning, WindLogo }
+    public enum ToolTipIconType { None, Application, Asterisk, Error, Exclamation, Hand, Information, Question, Warning, WindLogo, WindowsLogo = WindLogo }
     public enum ToolTipType { Default, Standard, SuperTip, Flyout }
     public enum ToolTipLocation { Default, BottomLeft, BottomCenter, BottomRight, TopLeft, TopCenter, TopRight, LeftTop, LeftCenter, LeftBottom, RightTop, RightCenter, RightBottom, Fixed }
     public enum ToolTipAnchor { Default, Object, Cursor }
@@ -458,7 +458,7 @@ namespace DevExpress.Utils.Menu
     }
     public partial class DXMenuItemCollection : List<DXMenuItem>
     {
-        public new int Add(DXMenuItem item) { base.Add(item); return Count - 1; }
+        public new int Add(DXMenuItem item) { base.Add(item); item.Collection = this; return Count - 1; }
         public void AddRange(DXMenuItem[] items) => base.AddRange(items);
         public new void Remove(DXMenuItem item) => base.Remove(item);
     }

@@ -11,7 +11,7 @@ Partial Public Class uPanelMzdPol
 
 #Region "Ovladanie prev zazanamov"
 
-    Public Sub RecordRead() Implements ISunEcoWinControl.RecordRead
+    Public Sub RecordRead()
 
         lProgramablyChanging = True
         Dim lPP As tDefiniciaMzdovaPolozka = Me.Uow.GetObjectByKey(Of tDefiniciaMzdovaPolozka)(Me.RecordId)
