@@ -104,6 +104,8 @@ Public Enum enumSposobZadaniaOznameniaZP
     <ComponentModel.Description("Zadanie PP")> Zadanim_PP = 10
     <ComponentModel.Description("Užívateľ")> Uzivatel = 20
     <ComponentModel.Description("Prečerpanie DV, voľna")> Precerpanie = 100
+    ' 003 EditPamOznamenieZP's name for a notice the user enters in the window (another version's "other").
+    <Global.System.ComponentModel.Browsable(False)> Ine = Uzivatel
 End Enum
 Public Enum enumDruhPrudu
     <ComponentModel.Description("AC")> AC
