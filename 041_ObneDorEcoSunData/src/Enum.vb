@@ -386,6 +386,8 @@ End Enum
 ''' </summary>
 Public Enum enumTypOsoby
     <Description("Dieťa")> Dieťa = 10
+    ' 003 EditRodinnyPrislusnik's spelling (no diacritics).
+    <Browsable(False)> Dieta = Dieťa
     <Description("Manžel/manželka")> Manžel_Manželka = 20
     <Description("Druh/družka")> Druh_Družka = 30
 End Enum
