@@ -19,10 +19,16 @@ Public Class NetBizRASTesty
     End Sub
 
 
+    ''' <summary> The catalogue's category group (one in the database: the service reads the first by its name). </summary>
+    Private Shared Function KategorieKatalogu(uow As UnitOfWorkEcoSun) As tKategorieStromSkupina
+        Return If(uow.FindObject(Of tKategorieStromSkupina)(CriteriaOperator.Parse("Nazov = ?", GetType(tKatalog).FullName)),
+                  New tKategorieStromSkupina(uow) With {.Nazov = GetType(tKatalog).FullName})
+    End Function
+
     <Fact>
     Public Sub KategorieKataloguSaVypisu()
         Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
-            Dim skupina As New tKategorieStromSkupina(uow) With {.Nazov = GetType(tKatalog).FullName}
+            Dim skupina = KategorieKatalogu(uow)
             Dim hlavna As New tKategorieStrom(uow) With {.Nazov = "Nápoje", .Kod = "NAP", .Skupina = skupina}
             Dim podkategoria As New tKategorieStrom(uow) With {.Nazov = "Džúsy", .Kod = "DZU", .Skupina = skupina, .Rodic = hlavna}
             uow.CommitChanges()
@@ -33,6 +39,25 @@ Public Class NetBizRASTesty
         Dim dzusy = kategorie.Single(Function(k) k("CategoryCode").ToString() = "DZU")
         Assert.Equal("Džúsy", dzusy("Name").ToString())
         Assert.Equal(kategorie.Single(Function(k) k("CategoryCode").ToString() = "NAP")("CategoryId").ToString(), dzusy("ParentId").ToString())
+    End Sub
+
+    <Fact>
+    Public Sub KategoriaSoSvojimObrazkom()
+        Dim obsah As Byte() = {&H89, &H50, &H4E, &H47, 4, 5}
+        Dim subor = Path.Combine(S.Obrazky, "ovocie.png")
+        File.WriteAllBytes(subor, obsah)
+        Dim id As Guid
+        Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
+            Dim skupina = KategorieKatalogu(uow)
+            Dim ovocie As New tKategorieStrom(uow) With {.Nazov = "Ovocie", .Kod = "OVO", .Skupina = skupina, .Obrazok1 = subor}
+            uow.CommitChanges()
+            id = ovocie.Oid
+        End Using
+        Dim kategoria = JObject.Parse(S.Ziskaj("categories/" & id.ToString()).Telo)
+        Assert.Equal("Ovocie", kategoria("Name").ToString())
+        Dim obrazok = kategoria("Pictures").Single()
+        Assert.Equal(subor, obrazok("FullPath").ToString())
+        Assert.Equal(obsah, S.Klient.GetByteArrayAsync($"{S.Url}categories/{id}/picture/{obrazok("PictureId")}").Result)
     End Sub
 
     <Fact>
@@ -52,6 +77,40 @@ Public Class NetBizRASTesty
             Assert.Equal(20D, dzus("VAT").Value(Of Decimal)())
             Assert.DoesNotContain(produkty, Function(p) p("ProductCode").ToString() = "PD1")
         Next
+    End Sub
+
+    <Fact>
+    Public Sub ProduktySaVyberuPodlaId()
+        Dim katalogy As tKatalog()
+        Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
+            Dim dph As New tDphSadzba(uow) With {.Percento = 20}
+            katalogy = {New tKatalog(uow) With {.Cislo = "MV1", .Nazov = "Minerálka", .DphSadzba = dph, .WebObchod = True, .WebObchody = S.Obchod.ToString()},
+                        New tKatalog(uow) With {.Cislo = "MV2", .Nazov = "Sóda", .DphSadzba = dph, .WebObchod = True, .WebObchody = S.Obchod.ToString()}}
+            uow.CommitChanges()
+        End Using
+        Assert.Contains(katalogy(1).Oid.ToString(), S.Ziskaj("productids").Telo)
+        For Each cesta In {"productsbyids", "v2/productsbyids", "test/productsbyids"}
+            Dim odpoved = S.Posli(cesta, New JArray(katalogy(1).Oid).ToString())
+            Assert.True(HttpStatusCode.OK = odpoved.Stav, cesta & ": " & odpoved.Telo)
+            Assert.Equal("Sóda", JArray.Parse(odpoved.Telo).Single()("Name").ToString())
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ProduktSoSvojimObrazkom()
+        Dim id As Guid
+        Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
+            Dim caj As New tKatalog(uow) With {.Cislo = "CJ1", .Nazov = "Čaj", .DphSadzba = New tDphSadzba(uow) With {.Percento = 10}, .WebObchod = True, .WebObchody = S.Obchod.ToString()}
+            uow.CommitChanges()
+            id = caj.Oid
+        End Using
+        Dim obsah As Byte() = {&HFF, &HD8, &HFF, &HE0, 1, 2, 3}
+        File.WriteAllBytes(Path.Combine(S.Obrazky, "Karty", "CJ1_1.jpg"), obsah)
+        Dim odpoved = S.Ziskaj("test/products/" & id.ToString())
+        Assert.True(HttpStatusCode.OK = odpoved.Stav, odpoved.Telo)
+        Dim obrazok = JObject.Parse(odpoved.Telo)("Pictures").Single()
+        Assert.Equal(obsah, S.Klient.GetByteArrayAsync($"{S.Url}products/{id}/picture/{obrazok("PictureId")}").Result)
+        Assert.Equal(HttpStatusCode.NotFound, S.Ziskaj("test/products/" & Guid.NewGuid().ToString()).Stav)
     End Sub
 
     <Fact>

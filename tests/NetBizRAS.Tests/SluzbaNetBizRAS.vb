@@ -20,6 +20,8 @@ Public Class SluzbaNetBizRAS
     Public ReadOnly Obchod As Guid
     Public ReadOnly Klient As New HttpClient With {.Timeout = TimeSpan.FromMinutes(5)}
     Public ReadOnly UrlEcoSunRAS As String
+    ''' <summary> The pictures' folder of the program's settings (CestaPreObrazky): the catalogue's in Karty. </summary>
+    Public ReadOnly Obrazky As String = Path.Combine(Adresar, "obrazky")
     Private ReadOnly Hosty As New List(Of Process)
 
     Public Sub New()
@@ -32,6 +34,9 @@ Public Class SluzbaNetBizRAS
             Obchod = web.Oid
             Prostredie.App.Nastavenia.Global.VlastnaOrganizacia = Prostredie.App.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
             Prostredie.App.Nastavenia.Global.SaveAndCommit()
+            Directory.CreateDirectory(Path.Combine(Obrazky, "Karty"))
+            Prostredie.App.NastaveniaFw.Global.CestaPreObrazky = Obrazky
+            Prostredie.App.NastaveniaFw.Global.SaveAndCommit()
         End Using
         Dim koren = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "..", "..", "..", ".."))
         Url = Spusti(Path.Combine(koren, "045_NetBizRAS", "src"), Adresar, New NetBizRAS.DataConfiguration With {.Rok = Now.Year.ToString(), .KodWebObchod = KodObchodu})
@@ -87,8 +92,9 @@ Public Class SluzbaNetBizRAS
         Return (odpoved.StatusCode, odpoved.Content.ReadAsStringAsync().Result)
     End Function
 
-    Public Function Posli(cesta As String, json As String) As (Stav As HttpStatusCode, Telo As String)
-        Dim odpoved = Klient.PutAsync(Url & cesta, New StringContent(json, Text.Encoding.UTF8, "application/json")).Result
+    Public Function Posli(cesta As String, json As String, Optional url As String = Nothing, Optional metoda As String = "PUT") As (Stav As HttpStatusCode, Telo As String)
+        Dim poziadavka As New HttpRequestMessage(New HttpMethod(metoda), If(url, Me.Url) & cesta) With {.Content = New StringContent(json, Text.Encoding.UTF8, "application/json")}
+        Dim odpoved = Klient.SendAsync(poziadavka).Result
         Return (odpoved.StatusCode, odpoved.Content.ReadAsStringAsync().Result)
     End Function
 
