@@ -140,7 +140,7 @@ Public Class tDokladCP
         End Get
         Set(value As String)
             ' Visual Basic ignores case, so _vs_obj is the same field as _vS_OBJ.
-            SetPropertyValue(_vs_obj, value)
+            SetPropertyValue(NameOf(VS_OBJ), _vs_obj, value)
         End Set
     End Property
 
@@ -153,7 +153,7 @@ Public Class tDokladCP
             Return _CisloCD
         End Get
         Set(value As String)
-            SetPropertyValue(_CisloCD, value)
+            SetPropertyValue(NameOf(CisloCD), _CisloCD, value)
         End Set
     End Property
 
@@ -165,7 +165,7 @@ Public Class tDokladCP
             Return _specialnaCenaNazov
         End Get
         Set(value As String)
-            SetPropertyValue(_specialnaCenaNazov, value)
+            SetPropertyValue(NameOf(SpecialnaCenaNazov), _specialnaCenaNazov, value)
         End Set
     End Property
 
@@ -175,7 +175,7 @@ Public Class tDokladCP
             Return _specialnaCena
         End Get
         Set(value As Decimal)
-            SetPropertyValue(_specialnaCena, value)
+            SetPropertyValue(NameOf(SpecialnaCena), _specialnaCena, value)
         End Set
     End Property
 
@@ -186,7 +186,7 @@ Public Class tDokladCP
             Return _prenajomCenaNazov
         End Get
         Set(value As String)
-            SetPropertyValue(_prenajomCenaNazov, value)
+            SetPropertyValue(NameOf(PrenajomCenaNazov), _prenajomCenaNazov, value)
         End Set
     End Property
 
@@ -196,7 +196,7 @@ Public Class tDokladCP
             Return _prenajomCena
         End Get
         Set(value As Decimal)
-            SetPropertyValue(_prenajomCena, value)
+            SetPropertyValue(NameOf(PrenajomCena), _prenajomCena, value)
         End Set
     End Property
 
@@ -207,7 +207,7 @@ Public Class tDokladCP
             Return _platobnePodmienky1
         End Get
         Set(value As String)
-            SetPropertyValue(_platobnePodmienky1, value)
+            SetPropertyValue(NameOf(PlatobnePodmienky1), _platobnePodmienky1, value)
         End Set
     End Property
 
@@ -217,7 +217,7 @@ Public Class tDokladCP
             Return _platobnePodmienky2
         End Get
         Set(value As String)
-            SetPropertyValue(_platobnePodmienky2, value)
+            SetPropertyValue(NameOf(PlatobnePodmienky2), _platobnePodmienky2, value)
         End Set
     End Property
 
@@ -228,7 +228,7 @@ Public Class tDokladCP
             Return _platobnePodmienky3
         End Get
         Set(value As String)
-            SetPropertyValue(_platobnePodmienky3, value)
+            SetPropertyValue(NameOf(PlatobnePodmienky3), _platobnePodmienky3, value)
         End Set
     End Property
 
@@ -238,7 +238,7 @@ Public Class tDokladCP
             Return _dodanie
         End Get
         Set(value As String)
-            SetPropertyValue(_dodanie, value)
+            SetPropertyValue(NameOf(Dodanie), _dodanie, value)
         End Set
     End Property
 
@@ -249,7 +249,7 @@ Public Class tDokladCP
             Return _platnostText
         End Get
         Set(value As String)
-            SetPropertyValue(_platnostText, value)
+            SetPropertyValue(NameOf(PlatnostText), _platnostText, value)
         End Set
     End Property
 
@@ -259,7 +259,7 @@ Public Class tDokladCP
             Return _zaruka
         End Get
         Set(value As String)
-            SetPropertyValue(_zaruka, value)
+            SetPropertyValue(NameOf(Zaruka), _zaruka, value)
         End Set
     End Property
 

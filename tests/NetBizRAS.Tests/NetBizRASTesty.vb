@@ -174,4 +174,151 @@ Public Class NetBizRASTesty
         Assert.True(zamestnanec("EmploymentStatusActive").Value(Of Boolean)())
         Assert.Equal(HttpStatusCode.NotFound, S.Ziskaj("employees/" & Guid.NewGuid().ToString(), S.UrlEcoSunRAS).Stav)
     End Sub
+
+    ''' <summary> A product of the shop with its card in the shop's warehouse "00" (the stock set as the balance after month 12). </summary>
+    Private Function Produkt(cislo As String, nazov As String, Optional ean As String = Nothing, Optional stav As Decimal = 0D) As tKatalog
+        Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
+            Dim katalog As New tKatalog(uow) With {.Cislo = cislo, .Nazov = nazov, .EAN = ean, .DphSadzba = New tDphSadzba(uow) With {.Percento = 20}, .WebObchod = True, .WebObchody = S.Obchod.ToString()}
+            Dim karta As New tKartaSkladova(uow) With {.Katalog = katalog, .Sklad = uow.GetObjectByKey(Of tSklad)(S.Sklad), .Stav12 = stav}
+            uow.CommitChanges()
+            Return katalog
+        End Using
+    End Function
+
+    Private Shared Function Firma(nazov As String, ico As String) As JObject
+        Return New JObject From {{"CustomerId", Guid.NewGuid()}, {"CustomerType", 1}, {"CompanyName", nazov}, {"RegistrationNumber", ico}}
+    End Function
+
+    Private Shared Function Polozka(cislo As String, mnozstvo As Decimal) As JObject
+        Return New JObject From {{"ProductCode", cislo}, {"Quantity", mnozstvo}, {"UnitPrice", 5}, {"UnitPriceVAT", 6}}
+    End Function
+
+    <Fact>
+    Public Sub EcoSunRAS_ProduktySoStavmiAParametrami()
+        Dim sampon = Produkt("SP1", "Šampón", stav:=40)
+        Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
+            Dim objem As New tParameterPolozka(uow) With {.Parameter = "Objem", .Typ = eParameterTyp.Text}
+            Dim hodnota As New tKatalogParameter(uow) With {.Katalog = uow.GetObjectByKey(Of tKatalog)(sampon.Oid), .Parameter = objem, .Hodnota = "250 ml"}
+            uow.CommitChanges()
+        End Using
+        Dim stavy = S.Ziskaj("products/stocks", S.UrlEcoSunRAS)
+        Assert.True(HttpStatusCode.OK = stavy.Stav, stavy.Telo)
+        Dim stav = JArray.Parse(stavy.Telo).Single(Function(p) p("ProductCode").ToString() = "SP1")("Stock").Single()
+        Assert.Equal("00", stav("WarehouseCode").ToString())
+        Assert.Equal(40D, stav("StockLevel").Value(Of Decimal)())
+        Dim parametre = S.Ziskaj("products/parameters", S.UrlEcoSunRAS)
+        Assert.True(HttpStatusCode.OK = parametre.Stav, parametre.Telo)
+        Dim parameter = JArray.Parse(parametre.Telo).Single(Function(p) p("ProductCode").ToString() = "SP1")("Parameters").Single()
+        Assert.Equal("Objem", parameter("ParameterName").ToString())
+        Assert.Equal("250 ml", parameter("Values").Single().ToString())
+    End Sub
+
+    <Fact>
+    Public Sub EcoSunRAS_ZakaznikSaUloziASoZlavami()
+        Dim id As Guid
+        Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
+            Dim org As New tOrganizacia(uow) With {.Nazov = "Pekáreň Klas", .OdberatelskaZlava = 5}
+            Dim zlava As New tTovarOdberatelZlava(uow) With {.Organizacia = org, .Katalog = New tKatalog(uow) With {.Cislo = "ZL1", .Nazov = "Rožok"}, .Zlava = 12}
+            uow.CommitChanges()
+            id = org.Oid
+        End Using
+        Dim zakaznik = Firma("Pekáreň Klas s.r.o.", "31415926")
+        zakaznik("CustomerId") = id
+        Dim ulozenie = S.Posli("customer", zakaznik.ToString(), S.UrlEcoSunRAS)
+        Assert.True(HttpStatusCode.OK = ulozenie.Stav, ulozenie.Telo)
+        Assert.Equal(id.ToString(), JToken.Parse(ulozenie.Telo).Value(Of String)())
+        Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
+            Assert.Equal("Pekáreň Klas s.r.o.", uow.GetObjectByKey(Of tOrganizacia)(id).Nazov)
+        End Using
+        Dim zlavy = S.Ziskaj($"customers/{id}/discounts", S.UrlEcoSunRAS)
+        Assert.True(HttpStatusCode.OK = zlavy.Stav, zlavy.Telo)
+        Dim z = JArray.Parse(zlavy.Telo).Single()
+        Assert.Equal(5D, z("PercentualDiscount").Value(Of Decimal)())
+        Assert.Equal(12D, z("ProductGroupDiscounts").Single()("PercentualDiscount").Value(Of Decimal)())
+    End Sub
+
+    <Fact>
+    Public Sub EcoSunRAS_ZakaznickaKartaSaZapiseAPrecita()
+        Dim karta = New JObject From {{"CustomerCardNumber", "ZK100"}, {"Name", "Vernostná"}, {"Company", Firma("Kvety s.r.o.", "44556677")}}.ToString()
+        Dim zapis = S.Posli("customercard", karta, S.UrlEcoSunRAS, "POST")
+        Assert.True(HttpStatusCode.OK = zapis.Stav, zapis.Telo)
+        Assert.True(JObject.Parse(zapis.Telo)("CustomerCreated").Value(Of Boolean)())
+        Dim opakovany = S.Posli("customercard", karta, S.UrlEcoSunRAS, "POST")
+        Assert.Equal(HttpStatusCode.BadRequest, opakovany.Stav)
+        Assert.Equal(CInt(EcoSunRAS.eErrorCode.CustomerCardExists), JObject.Parse(opakovany.Telo)("ErrorCode").Value(Of Integer)())
+        Dim precitana = JObject.Parse(S.Ziskaj("customercards/ZK100", S.UrlEcoSunRAS).Telo)
+        Assert.Equal("Vernostná", precitana("Name").ToString())
+        Assert.Equal("Kvety s.r.o.", precitana("CustomerFirstName").ToString())
+        Assert.Equal("44556677", precitana("CustomerLastName").ToString())
+        Assert.Equal(HttpStatusCode.NotFound, S.Ziskaj("customercards/ZK999", S.UrlEcoSunRAS).Stav)
+    End Sub
+
+    <Fact>
+    Public Sub EcoSunRAS_ObjednavkaSaUloziAJejStavSaPrecita()
+        Produkt("OB1", "Múka")
+        Dim id = Guid.NewGuid()
+        Dim zapis = S.Posli("order", New JObject From {{"OrderId", id}, {"OrderNumber", "W044-1"}, {"Customer", Firma("Mlyn a.s.", "12121212")},
+            {"Items", New JArray From {Polozka("OB1", 3)}}}.ToString(), S.UrlEcoSunRAS)
+        Assert.True(HttpStatusCode.OK = zapis.Stav, zapis.Telo)
+        Assert.Equal(id.ToString(), JObject.Parse(zapis.Telo)("OasisOrderId").ToString())
+        Dim stav = JArray.Parse(S.Ziskaj("orderstates/" & id.ToString(), S.UrlEcoSunRAS).Telo).Single()
+        Assert.Equal("W044-1", stav("OrderNumber").ToString())
+        Assert.Equal(CInt(EcoSunRAS.OrderStatus.Created), stav("Status").Value(Of Integer)())
+        Assert.Equal(id.ToString(), JArray.Parse(S.Ziskaj("orderstates/number/W044-1", S.UrlEcoSunRAS).Telo).Single()("OrderId").ToString())
+    End Sub
+
+    <Fact>
+    Public Sub EcoSunRAS_CenovaPonukaSaUlozi()
+        Produkt("CP1", "Cukor")
+        Dim id = Guid.NewGuid()
+        Dim zapis = S.Posli("offer", New JObject From {{"OfferId", id}, {"OfferNumber", "P044-1"}, {"Customer", Firma("Cukráreň s.r.o.", "23232323")},
+            {"Items", New JArray From {Polozka("CP1", 4)}}}.ToString(), S.UrlEcoSunRAS)
+        Assert.True(HttpStatusCode.OK = zapis.Stav, zapis.Telo)
+        Assert.Equal(id.ToString(), JObject.Parse(zapis.Telo)("OasisOfferId").ToString())
+        Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
+            Dim ponuka = uow.GetObjectByKey(Of tDokladCP)(id)
+            Assert.Equal("P044-1", ponuka.VS_OBJ)
+            Assert.Equal("Cukráreň s.r.o.", ponuka.Organizacia.Nazov)
+            Assert.Equal("CP1", ponuka.Polozky.Cast(Of tPol).Single().SkladKarta.Katalog.Cislo)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EcoSunRAS_RetinoDobropisSaUloziAkoObjednavka()
+        Produkt("RT1", "Hrnček")
+        Dim dobropis = New JObject From {{"created_at", "2026-12-01T10:00:00"}, {"event_type", "credit_note.created"},
+            {"credit_note", New JObject From {{"order_id", "R-77"}, {"variable_symbol", "R-77"}, {"currency", ""},
+                {"customer", New JObject From {{"name", "Eva Malá"}, {"city", "Nitra"}, {"country", "SK"}}},
+                {"lines", New JArray From {New JObject From {{"product_id", "RT1"}, {"name", "Hrnček"}, {"amount", 2}, {"price", 12}}}}}}}.ToString()
+        Dim zapis = S.Posli("retino/creditnote/order", dobropis, S.UrlEcoSunRAS, "POST")
+        Assert.True(HttpStatusCode.OK = zapis.Stav, zapis.Telo)
+        Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
+            Dim doklad = uow.GetObjectByKey(Of tDokladODPFV)(Guid.Parse(JObject.Parse(zapis.Telo)("OasisOrderId").ToString()))
+            Assert.True(doklad.Dobropis)
+            Assert.Equal("Eva Malá", doklad.Organizacia.Nazov)
+            Dim riadok = doklad.Polozky.Cast(Of tPol).Single()
+            Assert.Equal(-2D, riadok.Vydaj)
+            Assert.Equal(6D, riadok.CenaDph)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EcoSunRAS_DorraTixDokladAProduktPodlaEAN()
+        Produkt("DT1", "Skrutka M6", "8580000000016", 15)
+        Dim id = Guid.NewGuid()
+        Dim zapis = S.Posli("order", New JObject From {{"OrderId", id}, {"OrderNumber", "W044-2"}, {"Customer", Firma("Stavby s.r.o.", "34343434")},
+            {"Items", New JArray From {Polozka("DT1", 7)}}}.ToString(), S.UrlEcoSunRAS)
+        Assert.True(HttpStatusCode.OK = zapis.Stav, zapis.Telo)
+        Dim cislo = JArray.Parse(S.Ziskaj("orderstates/" & id.ToString(), S.UrlEcoSunRAS).Telo).Single()("InternalOrderNumber").ToString()
+        Dim doklad = S.Ziskaj($"dorratix/document/OD-{cislo}/SKENER1", S.UrlEcoSunRAS)
+        Assert.True(HttpStatusCode.OK = doklad.Stav, doklad.Telo)
+        Dim riadok = JArray.Parse(doklad.Telo).Single()
+        Assert.Equal("DT1", riadok("cisskk").ToString())
+        Assert.Equal("8580000000016", riadok("eankod").ToString())
+        Assert.Equal("7", riadok("qtypoz").ToString())
+        Dim info = S.Ziskaj("dorratix/product/8580000000016", S.UrlEcoSunRAS)
+        Assert.True(HttpStatusCode.OK = info.Stav, info.Telo)
+        Dim polia = JObject.Parse(info.Telo)("posts")
+        Assert.Equal("Skrutka M6", polia.Single(Function(p) p("title").ToString() = "Názov")("value").ToString())
+    End Sub
 End Class

@@ -18,6 +18,8 @@ Public Class SluzbaNetBizRAS
     Public ReadOnly Adresar As String = Path.Combine(Path.GetTempPath(), "netbizras-" & Guid.NewGuid().ToString("N"))
     Public ReadOnly Url As String
     Public ReadOnly Obchod As Guid
+    ''' <summary> The shop's warehouse "00": its cards are exported (KartyExpSklady) and orders and offers are taken from it (ObjImpSklad, CpImpSklad). </summary>
+    Public ReadOnly Sklad As Guid
     Public ReadOnly Klient As New HttpClient With {.Timeout = TimeSpan.FromMinutes(5)}
     Public ReadOnly UrlEcoSunRAS As String
     ''' <summary> The pictures' folder of the program's settings (CestaPreObrazky): the catalogue's in Karty. </summary>
@@ -28,10 +30,14 @@ Public Class SluzbaNetBizRAS
         Prostredie = New EcoSunProstredie(eXPOProviders.MySQL, Server)
         Using uow As New UnitOfWorkEcoSun(Prostredie.App)
             Dim typ As New tDokladTyp(uow) With {.Kod = "OBJW", .TypPohybu = New tTypPohybu(uow) With {.Kod = eTpoh.OD_PFV, .Nazov = "Objednávka"}}
-            Dim web As New tWebObchod(uow) With {.Kod = KodObchodu, .KartyExpCena = eAkaCenaTyp.Cena_1, .ObjImpTypDokladu = typ.Kod}
+            Dim hlavny As New tSklad(uow) With {.Cislo = "00", .Nazov = "Hlavný sklad"}
+            Dim web As New tWebObchod(uow) With {.Kod = KodObchodu, .KartyExpCena = eAkaCenaTyp.Cena_1, .ObjImpTypDokladu = typ.Kod, .ObjImpSklad = hlavny.Cislo, .CpImpSklad = hlavny.Cislo}
             Dim firma As New tOrganizacia(uow) With {.Nazov = "Predajňa s.r.o.", .ICO = "35757442", .ICDPH = "SK2020202020"}
             uow.CommitChanges()
             Obchod = web.Oid
+            Sklad = hlavny.Oid
+            web.KartyExpSklady = Sklad.ToString()
+            uow.CommitChanges()
             Prostredie.App.Nastavenia.Global.VlastnaOrganizacia = Prostredie.App.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
             Prostredie.App.Nastavenia.Global.SaveAndCommit()
             Directory.CreateDirectory(Path.Combine(Obrazky, "Karty"))
