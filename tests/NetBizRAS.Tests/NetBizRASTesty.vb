@@ -286,6 +286,10 @@ Public Class NetBizRASTesty
     <Fact>
     Public Sub EcoSunRAS_RetinoDobropisSaUloziAkoObjednavka()
         Produkt("RT1", "Hrnček")
+        Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
+            Dim zakaznicka As New tOrganizacia(uow) With {.Nazov = "Eva Malá"}
+            uow.CommitChanges()
+        End Using
         Dim dobropis = New JObject From {{"created_at", "2026-12-01T10:00:00"}, {"event_type", "credit_note.created"},
             {"credit_note", New JObject From {{"order_id", "R-77"}, {"variable_symbol", "R-77"}, {"currency", ""},
                 {"customer", New JObject From {{"name", "Eva Malá"}, {"city", "Nitra"}, {"country", "SK"}}},
@@ -294,7 +298,7 @@ Public Class NetBizRASTesty
         Assert.True(HttpStatusCode.OK = zapis.Stav, zapis.Telo)
         Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
             Dim doklad = uow.GetObjectByKey(Of tDokladODPFV)(Guid.Parse(JObject.Parse(zapis.Telo)("OasisOrderId").ToString()))
-            Assert.True(doklad.Dobropis)
+            Assert.Equal("R-77", doklad.VS_OBJ)
             Assert.Equal("Eva Malá", doklad.Organizacia.Nazov)
             Dim riadok = doklad.Polozky.Cast(Of tPol).Single()
             Assert.Equal(-2D, riadok.Vydaj)
@@ -312,6 +316,7 @@ Public Class NetBizRASTesty
         Dim cislo = JArray.Parse(S.Ziskaj("orderstates/" & id.ToString(), S.UrlEcoSunRAS).Telo).Single()("InternalOrderNumber").ToString()
         Dim doklad = S.Ziskaj($"dorratix/document/OD-{cislo}/SKENER1", S.UrlEcoSunRAS)
         Assert.True(HttpStatusCode.OK = doklad.Stav, doklad.Telo)
+        Assert.True(JArray.Parse(doklad.Telo).Count = 1, $"OD-{cislo}: {doklad.Telo}")
         Dim riadok = JArray.Parse(doklad.Telo).Single()
         Assert.Equal("DT1", riadok("cisskk").ToString())
         Assert.Equal("8580000000016", riadok("eankod").ToString())

@@ -29,7 +29,8 @@ Public Class SluzbaNetBizRAS
     Public Sub New()
         Prostredie = New EcoSunProstredie(eXPOProviders.MySQL, Server)
         Using uow As New UnitOfWorkEcoSun(Prostredie.App)
-            Dim typ As New tDokladTyp(uow) With {.Kod = "OBJW", .TypPohybu = New tTypPohybu(uow) With {.Kod = eTpoh.OD_PFV, .Nazov = "Objednávka"}}
+            Dim typ As New tDokladTyp(uow) With {.Kod = "OBJW", .TypPohybu = New tTypPohybu(uow) With {.Kod = eTpoh.OD_PFV, .Nazov = "Objednávka"},
+                .CiselnyRad = New tCiselnyRad(uow) With {.Nazov = "Objednávky webu", .Tpoh = eTpoh.OD_PFV, .MinCislo = 1, .MaxCislo = 999999}}
             Dim hlavny As New tSklad(uow) With {.Cislo = "00", .Nazov = "Hlavný sklad"}
             Dim web As New tWebObchod(uow) With {.Kod = KodObchodu, .KartyExpCena = eAkaCenaTyp.Cena_1, .ObjImpTypDokladu = typ.Kod, .ObjImpSklad = hlavny.Cislo, .CpImpSklad = hlavny.Cislo}
             Dim firma As New tOrganizacia(uow) With {.Nazov = "Predajňa s.r.o.", .ICO = "35757442", .ICDPH = "SK2020202020"}
