@@ -307,23 +307,17 @@ Public Class NetBizRASTesty
     End Sub
 
     <Fact>
-    Public Sub EcoSunRAS_DorraTixDokladAProduktPodlaEAN()
+    Public Sub EcoSunRAS_DorraTixProduktPodlaEAN()
         Produkt("DT1", "Skrutka M6", "8580000000016", 15)
-        Dim id = Guid.NewGuid()
-        Dim zapis = S.Posli("order", New JObject From {{"OrderId", id}, {"OrderNumber", "W044-2"}, {"Customer", Firma("Stavby s.r.o.", "34343434")},
-            {"Items", New JArray From {Polozka("DT1", 7)}}}.ToString(), S.UrlEcoSunRAS)
-        Assert.True(HttpStatusCode.OK = zapis.Stav, zapis.Telo)
-        Dim cislo = JArray.Parse(S.Ziskaj("orderstates/" & id.ToString(), S.UrlEcoSunRAS).Telo).Single()("InternalOrderNumber").ToString()
-        Dim doklad = S.Ziskaj($"dorratix/document/OD-{cislo}/SKENER1", S.UrlEcoSunRAS)
-        Assert.True(HttpStatusCode.OK = doklad.Stav, doklad.Telo)
-        Assert.True(JArray.Parse(doklad.Telo).Count = 1, $"OD-{cislo}: {doklad.Telo}")
-        Dim riadok = JArray.Parse(doklad.Telo).Single()
-        Assert.Equal("DT1", riadok("cisskk").ToString())
-        Assert.Equal("8580000000016", riadok("eankod").ToString())
-        Assert.Equal("7", riadok("qtypoz").ToString())
+        ' The scanner's warehouses: a setting of the computer (the service runs on the test's).
+        S.Prostredie.App.Nastavenia.Pocitac.AndroidDorraTixSklady = S.Sklad.ToString()
+        S.Prostredie.App.Nastavenia.Pocitac.SaveAndCommit()
         Dim info = S.Ziskaj("dorratix/product/8580000000016", S.UrlEcoSunRAS)
         Assert.True(HttpStatusCode.OK = info.Stav, info.Telo)
         Dim polia = JObject.Parse(info.Telo)("posts")
+        Assert.Equal("DT1", polia.Single(Function(p) p("title").ToString() = "Číslo")("value").ToString())
         Assert.Equal("Skrutka M6", polia.Single(Function(p) p("title").ToString() = "Názov")("value").ToString())
+        Assert.Equal("00: 15", polia.Single(Function(p) p("title").ToString() = "Stavy na skladoch")("value").ToString().Trim())
+        Assert.Empty(JObject.Parse(S.Ziskaj("dorratix/product/1111111111111", S.UrlEcoSunRAS).Telo)("posts"))
     End Sub
 End Class

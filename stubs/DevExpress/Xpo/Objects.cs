@@ -102,7 +102,8 @@ namespace DevExpress.Xpo
         {
             if (Equals(propertyValueHolder, newValue)) return false;
             var old = propertyValueHolder; propertyValueHolder = newValue;
-            OnChanged(propertyName, old, newValue);
+            // As XPO: a value read while the object loads is no change (the classes' OnChanged overrides do not run then).
+            if (!isLoading) OnChanged(propertyName, old, newValue);
             return true;
         }
         protected bool SetPropertyValue(string propertyName, object newValue)
@@ -111,7 +112,7 @@ namespace DevExpress.Xpo
             var m = ClassInfo.FindMember(propertyName);
             if (m != null) newValue = ValueConvert.To(newValue, m.MemberType);
             if (Equals(old, newValue)) return false;
-            store[propertyName] = newValue; OnChanged(propertyName, old, newValue); return true;
+            store[propertyName] = newValue; if (!isLoading) OnChanged(propertyName, old, newValue); return true;
         }
         protected bool SetPropertyValue<T>(string propertyName, T newValue) => SetPropertyValue(propertyName, (object)newValue);
         protected object GetPropertyValue(string propertyName)
