@@ -18,20 +18,32 @@ Public Class SluzbaNetBizRAS
     Public ReadOnly Adresar As String = Path.Combine(Path.GetTempPath(), "netbizras-" & Guid.NewGuid().ToString("N"))
     Public ReadOnly Url As String
     Public ReadOnly Obchod As Guid
+    ''' <summary> The shop's warehouse "00": its cards are exported (KartyExpSklady) and orders and offers are taken from it (ObjImpSklad, CpImpSklad). </summary>
+    Public ReadOnly Sklad As Guid
     Public ReadOnly Klient As New HttpClient With {.Timeout = TimeSpan.FromMinutes(5)}
     Public ReadOnly UrlEcoSunRAS As String
+    ''' <summary> The pictures' folder of the program's settings (CestaPreObrazky): the catalogue's in Karty. </summary>
+    Public ReadOnly Obrazky As String = Path.Combine(Adresar, "obrazky")
     Private ReadOnly Hosty As New List(Of Process)
 
     Public Sub New()
         Prostredie = New EcoSunProstredie(eXPOProviders.MySQL, Server)
         Using uow As New UnitOfWorkEcoSun(Prostredie.App)
-            Dim typ As New tDokladTyp(uow) With {.Kod = "OBJW", .TypPohybu = New tTypPohybu(uow) With {.Kod = eTpoh.OD_PFV, .Nazov = "Objednávka"}}
-            Dim web As New tWebObchod(uow) With {.Kod = KodObchodu, .KartyExpCena = eAkaCenaTyp.Cena_1, .ObjImpTypDokladu = typ.Kod}
+            Dim typ As New tDokladTyp(uow) With {.Kod = "OBJW", .TypPohybu = New tTypPohybu(uow) With {.Kod = eTpoh.OD_PFV, .Nazov = "Objednávka"},
+                .CiselnyRad = New tCiselnyRad(uow) With {.Nazov = "Objednávky webu", .Tpoh = eTpoh.OD_PFV, .MinCislo = 1, .MaxCislo = 999999}}
+            Dim hlavny As New tSklad(uow) With {.Cislo = "00", .Nazov = "Hlavný sklad"}
+            Dim web As New tWebObchod(uow) With {.Kod = KodObchodu, .KartyExpCena = eAkaCenaTyp.Cena_1, .ObjImpTypDokladu = typ.Kod, .ObjImpSklad = hlavny.Cislo, .CpImpSklad = hlavny.Cislo}
             Dim firma As New tOrganizacia(uow) With {.Nazov = "Predajňa s.r.o.", .ICO = "35757442", .ICDPH = "SK2020202020"}
             uow.CommitChanges()
             Obchod = web.Oid
+            Sklad = hlavny.Oid
+            web.KartyExpSklady = Sklad.ToString()
+            uow.CommitChanges()
             Prostredie.App.Nastavenia.Global.VlastnaOrganizacia = Prostredie.App.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
             Prostredie.App.Nastavenia.Global.SaveAndCommit()
+            Directory.CreateDirectory(Path.Combine(Obrazky, "Karty"))
+            Prostredie.App.NastaveniaFw.Global.CestaPreObrazky = Obrazky
+            Prostredie.App.NastaveniaFw.Global.SaveAndCommit()
         End Using
         Dim koren = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "..", "..", "..", ".."))
         Url = Spusti(Path.Combine(koren, "045_NetBizRAS", "src"), Adresar, New NetBizRAS.DataConfiguration With {.Rok = Now.Year.ToString(), .KodWebObchod = KodObchodu})
@@ -87,8 +99,9 @@ Public Class SluzbaNetBizRAS
         Return (odpoved.StatusCode, odpoved.Content.ReadAsStringAsync().Result)
     End Function
 
-    Public Function Posli(cesta As String, json As String) As (Stav As HttpStatusCode, Telo As String)
-        Dim odpoved = Klient.PutAsync(Url & cesta, New StringContent(json, Text.Encoding.UTF8, "application/json")).Result
+    Public Function Posli(cesta As String, json As String, Optional url As String = Nothing, Optional metoda As String = "PUT") As (Stav As HttpStatusCode, Telo As String)
+        Dim poziadavka As New HttpRequestMessage(New HttpMethod(metoda), If(url, Me.Url) & cesta) With {.Content = New StringContent(json, Text.Encoding.UTF8, "application/json")}
+        Dim odpoved = Klient.SendAsync(poziadavka).Result
         Return (odpoved.StatusCode, odpoved.Content.ReadAsStringAsync().Result)
     End Function
 
