@@ -141,6 +141,12 @@ Public Module SpolFun
         If TypeOf lLookUpEdit Is bSearchLookUpEditLinq AndAlso TypeOf lQuery Is QueryHelper Then
             CType(lLookUpEdit, bSearchLookUpEditLinq).SetDataSource(CType(lQuery, QueryHelper))
             NastavLookUp(lLookUpEdit, lDisplayMember, Nothing, lDataMember, lStlpce, lSirkaPopupOkna)
+            ' A Linq lookup's EditValue is the row's Oid; the row itself ("X!") goes through EditValueObject.
+            CType(lLookUpEdit, bSearchLookUpEditLinq).jeLinq = True
+            If If(lDataMember, "").EndsWith("!") Then
+                Naviaz(lLookUpEdit, "EditValueObject", lEditCollection, lDataMember)
+                Return
+            End If
         Else
             NastavLookUp(lLookUpEdit, lDisplayMember, lQuery, lDataMember, lStlpce, lSirkaPopupOkna)
         End If
