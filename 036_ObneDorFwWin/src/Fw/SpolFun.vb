@@ -47,6 +47,8 @@ Public Module SpolFun
         Next
         Dim nb As New Binding(vlastnostCtrl, obj, clen, True, rezim)
         nb.NullValue = Nothing
+        ' An emptied editor gives DBNull; a reference member takes Nothing (Mono's binding would set DBNull into it).
+        AddHandler nb.Parse, Sub(o, e) If e.Value Is DBNull.Value AndAlso e.DesiredType IsNot Nothing AndAlso Not e.DesiredType.IsValueType Then e.Value = Nothing
         c.DataBindings.Add(nb)
     End Sub
 
