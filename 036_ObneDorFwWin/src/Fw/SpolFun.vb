@@ -47,6 +47,8 @@ Public Module SpolFun
         Next
         Dim nb As New Binding(vlastnostCtrl, obj, clen, True, rezim)
         nb.NullValue = Nothing
+        ' An emptied editor gives DBNull; a reference member takes Nothing (Mono's binding would set DBNull into it).
+        AddHandler nb.Parse, Sub(o, e) If e.Value Is DBNull.Value AndAlso e.DesiredType IsNot Nothing AndAlso Not e.DesiredType.IsValueType Then e.Value = Nothing
         c.DataBindings.Add(nb)
     End Sub
 
@@ -141,6 +143,12 @@ Public Module SpolFun
         If TypeOf lLookUpEdit Is bSearchLookUpEditLinq AndAlso TypeOf lQuery Is QueryHelper Then
             CType(lLookUpEdit, bSearchLookUpEditLinq).SetDataSource(CType(lQuery, QueryHelper))
             NastavLookUp(lLookUpEdit, lDisplayMember, Nothing, lDataMember, lStlpce, lSirkaPopupOkna)
+            ' A Linq lookup's EditValue is the row's Oid; the row itself ("X!") goes through EditValueObject.
+            CType(lLookUpEdit, bSearchLookUpEditLinq).jeLinq = True
+            If If(lDataMember, "").EndsWith("!") Then
+                Naviaz(lLookUpEdit, "EditValueObject", lEditCollection, lDataMember)
+                Return
+            End If
         Else
             NastavLookUp(lLookUpEdit, lDisplayMember, lQuery, lDataMember, lStlpce, lSirkaPopupOkna)
         End If
