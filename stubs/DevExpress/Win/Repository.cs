@@ -593,7 +593,7 @@ namespace DevExpress.XtraEditors.Repository
     }
     public partial class RepositoryItemCollection : List<RepositoryItem>
     {
-        public RepositoryItem Add(string editorName) { RepositoryItem r = new RepositoryItemTextEdit(); base.Add(r); return r; }
+        public RepositoryItem Add(string editorName) { RepositoryItem r = (RepositoryItem)System.Activator.CreateInstance(System.Type.GetType("DevExpress.XtraEditors.Repository.RepositoryItem" + editorName) ?? typeof(RepositoryItemTextEdit)); base.Add(r); return r; }
         public void AddRange(RepositoryItem[] items) => base.AddRange(items);
     }
     public partial class PersistentRepository : Component

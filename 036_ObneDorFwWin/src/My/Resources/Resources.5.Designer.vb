@@ -357,7 +357,7 @@ Namespace My.Resources
         Friend ReadOnly Property PrazdneKoliesko() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("PrazdneKoliesko", resourceCulture)
-                Return CType(obj, System.Drawing.Bitmap)
+                Return If(CType(obj, System.Drawing.Bitmap), New System.Drawing.Bitmap(16, 16)) ' the image is absent: a blank one (the grid column header adds it to its image list)
             End Get
         End Property
 

@@ -41,7 +41,7 @@ Namespace My.Resources
         Friend ReadOnly Property spinka_grid() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("spinka_grid", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj, System.Drawing.Bitmap), New System.Drawing.Bitmap(16, 16)) ' the image is absent: a blank one (the grid column header adds it to its image list)
             End Get
         End Property
         
@@ -123,7 +123,7 @@ Namespace My.Resources
         Friend ReadOnly Property Sprava16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Sprava16x16", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj, System.Drawing.Bitmap), New System.Drawing.Bitmap(16, 16)) ' the image is absent: a blank one (the grid column header adds it to its image list)
             End Get
         End Property
         

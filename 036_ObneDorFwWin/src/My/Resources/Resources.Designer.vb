@@ -915,7 +915,7 @@ Namespace My.Resources
         Friend ReadOnly Property BO_Contact() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("BO_Contact", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj, System.Drawing.Bitmap), New System.Drawing.Bitmap(16, 16)) ' the image is absent: a blank one (the grid column header adds it to its image list)
             End Get
         End Property
         
