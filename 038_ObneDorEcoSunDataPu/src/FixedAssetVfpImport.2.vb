@@ -32,31 +32,31 @@ Partial Public Class FixedAssetVfpImport
 
         lMajetok.Nazov = lDbf.nazov
         If lDbf.typ_im = "HIM" Then
-            lMajetok.Typ = eMajetokTyp.HIM
+            lMajetok.Typ = eMajetokTyp.Hmotný
         Else
             lMajetok.Typ = eMajetokTyp.OM
         End If
         Select Case lDbf.odptyp
-            Case "R" : lMajetok.VfpDanovyOdpis = eMajetokOdpis.Rovnomerny
-            Case "Z" : lMajetok.VfpDanovyOdpis = eMajetokOdpis.Zrychleny
-            Case "M" : lMajetok.VfpDanovyOdpis = eMajetokOdpis.Mimoradny
+            Case "R" : lMajetok.VfpDanovyOdpis = eMajetokOdpis.Rovnomerný
+            Case "Z" : lMajetok.VfpDanovyOdpis = eMajetokOdpis.Zrýchlený
+            Case "M" : lMajetok.VfpDanovyOdpis = eMajetokOdpis.Mimoriadny
         End Select
         Select Case lDbf.odptypuct
-            Case "R" : lMajetok.VfpUctovnyOdpis = eMajetokOdpis.Rovnomerny
-            Case "Z" : lMajetok.VfpUctovnyOdpis = eMajetokOdpis.Zrychleny
-            Case "M" : lMajetok.VfpUctovnyOdpis = eMajetokOdpis.Mimoradny
+            Case "R" : lMajetok.VfpUctovnyOdpis = eMajetokOdpis.Rovnomerný
+            Case "Z" : lMajetok.VfpUctovnyOdpis = eMajetokOdpis.Zrýchlený
+            Case "M" : lMajetok.VfpUctovnyOdpis = eMajetokOdpis.Mimoriadny
         End Select
 
         If lDbf.to1dan = "P" Then
-            lMajetok.VfpDanovyOdpis1rok = eMajetokOdpis1rok.Platny
+            lMajetok.VfpDanovyOdpis1rok = eMajetokOdpis1rok.Plnou_čiastkou
         Else
-            lMajetok.VfpDanovyOdpis1rok = eMajetokOdpis1rok.Neplatny
+            lMajetok.VfpDanovyOdpis1rok = eMajetokOdpis1rok.Alikvotne
         End If
 
         If lDbf.to1uct = "P" Then
-            lMajetok.VfpUctovnyOdpis1rok = eMajetokOdpis1rok.Platny
+            lMajetok.VfpUctovnyOdpis1rok = eMajetokOdpis1rok.Plnou_čiastkou
         Else
-            lMajetok.VfpUctovnyOdpis1rok = eMajetokOdpis1rok.Neplatny
+            lMajetok.VfpUctovnyOdpis1rok = eMajetokOdpis1rok.Alikvotne
         End If
 
         ' Empty, zero or unknown groups fall back to tax group 1.
@@ -161,7 +161,7 @@ Partial Public Class FixedAssetVfpImport
 
         ' SingleOrDefault throws if the card has more than one acquisition movement, so at most
         ' one may exist after PridajPohybyMajetok.
-        Dim lPohybNadobudnutie As tPohybMajetok = lMajetok.Pohyby.Cast(Of tPohybMajetok).Where(Function(o) o.DruhPohybu.Typ = eTypPohybuMajetok.ObstaranieZaradenie).Select(Function(o) o).SingleOrDefault
+        Dim lPohybNadobudnutie As tPohybMajetok = lMajetok.Pohyby.Cast(Of tPohybMajetok).Where(Function(o) o.DruhPohybu.Typ = eTypPohybuMajetok.Zaradenie).Select(Function(o) o).SingleOrDefault
         If lPohybNadobudnutie IsNot Nothing Then
             lPohybNadobudnutie.ZostatkovaCena = lDbf.z_zos_dan
             lPohybNadobudnutie.ZostatkovaCenaUctovna = lDbf.z_zos_uct

@@ -270,14 +270,14 @@ Partial Public Class FixedAssetVfpImport
                                               Where x.VfpMesiac = mmesiac _
                                               And x.VfpRok = mOdpisMesacnyMajetok.Rok _
                                               And Not (x.DruhPohybu Is Nothing) _
-                                              AndAlso x.DruhPohybu.Typ = eTypPohybuMajetok.VyradenieMajetku_YBd_YZ_NI
+                                              AndAlso x.DruhPohybu.Typ = eTypPohybuMajetok.Vyradenie
                                               Select x.Ciastka).Sum
 
             korekciaOpravkyVyradenieUctovne = (From x As tPohybMajetok In mOdpisMesacnyMajetok.Karta.Pohyby
                                                Where x.VfpMesiac = mmesiac _
                                                And x.VfpRok = mOdpisMesacnyMajetok.Rok _
                                                And Not (x.DruhPohybu Is Nothing) _
-                                               AndAlso x.DruhPohybu.Typ = eTypPohybuMajetok.VyradenieMajetku_YBd_YZ_NI
+                                               AndAlso x.DruhPohybu.Typ = eTypPohybuMajetok.Vyradenie
                                                Select x.CiastkaUctovna).Sum
             ' Disposal corrections are rounded to 2 places away from zero, e.g. 12.345 becomes
             ' 12.35.

@@ -32,27 +32,27 @@ Partial Public Class FixedAssetVfpImport
         ' ZVYP all become Prevod.
         Select Case VfpDbf.poh_hod
             Case "ZAR"
-                item.Typ = eTypPohybuMajetok.OstatnyZvysenieMajetku
+                item.Typ = eTypPohybuMajetok.Zaradenie
             Case "ZVY1"
-                item.Typ = eTypPohybuMajetok.Prevod
+                item.Typ = eTypPohybuMajetok.ZvysenieCeny
             Case "ZVYS"
-                item.Typ = eTypPohybuMajetok.Prevod
+                item.Typ = eTypPohybuMajetok.ZvysenieCeny
             Case "VYR"
                 item.Typ = eTypPohybuMajetok.Vyradenie
             Case "VYRC"
-                item.Typ = eTypPohybuMajetok.VyradenieCastky
+                item.Typ = eTypPohybuMajetok.CiastocneVyradenie
             Case "SKOD"
-                item.Typ = eTypPohybuMajetok.InventarizaciaRozdiely
+                item.Typ = eTypPohybuMajetok.ZnizenieCeny
             Case "ZVYP"
-                item.Typ = eTypPohybuMajetok.Prevod
+                item.Typ = eTypPohybuMajetok.ZvysenieCeny
             Case "ZARS"
-                item.Typ = eTypPohybuMajetok.PresunMedziOdpisovymiSkupinami
+                item.Typ = eTypPohybuMajetok.ZmenaOdpisovejSkupiny
             Case "ZNIZ"
-                item.Typ = eTypPohybuMajetok.InventarizaciaRozdiely
+                item.Typ = eTypPohybuMajetok.ZnizenieCeny
             Case "ZNIP"
-                item.Typ = eTypPohybuMajetok.InventarizaciaRozdiely
+                item.Typ = eTypPohybuMajetok.ZnizenieCeny
             Case "ZMRO"
-                item.Typ = eTypPohybuMajetok.OstatnyZmrazenieOdpisu
+                item.Typ = eTypPohybuMajetok.ZmrazenieRocnehoOdpisu
         End Select
         ' From here item holds the record with code "50", not the imported row. Type and name
         ' are set only when NovyZaznam reports it new, so an existing "50" keeps its own
@@ -60,7 +60,7 @@ Partial Public Class FixedAssetVfpImport
         ' the end.
         item = DajObjekt(Of tDruhPohybuMajetok)(NameOf(tDruhPohybuMajetok.Kod), "50", uow, True)
         If item.NovyZaznam Then
-            item.Typ = eTypPohybuMajetok.OstatnyZmrazenieOdpisu
+            item.Typ = eTypPohybuMajetok.ZmrazenieRocnehoOdpisu
             item.Nazov = "Zmrazenie ročného odpisu"
         End If
 
@@ -93,9 +93,9 @@ Partial Public Class FixedAssetVfpImport
 
         item.Nazov = VfpDbf.nazov_d + VfpDbf.nazov_p
         If VfpDbf.typ_im = "HIM" Then
-            item.Typ = eMajetokTyp.HmotnyMajetok
+            item.Typ = eMajetokTyp.Hmotný
         Else
-            item.Typ = eMajetokTyp.NeHmotnyMajetok
+            item.Typ = eMajetokTyp.Nehmotný
         End If
 
         ' Depreciation groups are matched by their text form, so odpskup is converted to a
@@ -183,83 +183,83 @@ Partial Public Class FixedAssetVfpImport
 
         Select Case VfpDbf.karoseria
             Case "BA"
-                item.DruhKaroserie = eDmvDruhKaroserie.Sedan
+                item.DruhKaroserie = eDmvDruhKaroserie.BA
             Case "BB"
-                item.DruhKaroserie = eDmvDruhKaroserie.Kombi
+                item.DruhKaroserie = eDmvDruhKaroserie.BB
             Case "BC"
-                item.DruhKaroserie = eDmvDruhKaroserie.Lazton
+                item.DruhKaroserie = eDmvDruhKaroserie.BC
             Case "BD"
-                item.DruhKaroserie = eDmvDruhKaroserie.Skladovy
+                item.DruhKaroserie = eDmvDruhKaroserie.BD
             ' Unknown or empty body codes become Neurceno.
             Case Else
-                item.DruhKaroserie = eDmvDruhKaroserie.Neurceno
+                item.DruhKaroserie = eDmvDruhKaroserie.Neurčené
         End Select
 
         Select Case VfpDbf.pruzenie
             Case "vzduch"
-                item.TypHnacichNaprav = eDmvTypHnacichNaprav.Vzduch
+                item.TypHnacichNaprav = eDmvTypHnacichNaprav.VzduchovéPruženie
             Case "ine"
-                item.TypHnacichNaprav = eDmvTypHnacichNaprav.Ine
+                item.TypHnacichNaprav = eDmvTypHnacichNaprav.InýSystémPruženia
             Case Else
-                item.TypHnacichNaprav = eDmvTypHnacichNaprav.Neurceny
+                item.TypHnacichNaprav = eDmvTypHnacichNaprav.Neurčené
         End Select
 
         ' An unknown or empty category defaults to Kat_M1, not to an unset value, so such rows
         ' import as that category.
         Select Case VfpDbf.kategdruh
-            Case "L" : item.DmvKategoria = eDmvKategoria.Ostatne_L
-            Case "L1e" : item.DmvKategoria = eDmvKategoria.Kat_L1e
-            Case "L2e" : item.DmvKategoria = eDmvKategoria.Kat_L2e
-            Case "L3e" : item.DmvKategoria = eDmvKategoria.Kat_L3e
-            Case "L4e" : item.DmvKategoria = eDmvKategoria.Kat_L4e
-            Case "L5e" : item.DmvKategoria = eDmvKategoria.Kat_L5e
-            Case "L6e" : item.DmvKategoria = eDmvKategoria.Kat_L6e
-            Case "L7e" : item.DmvKategoria = eDmvKategoria.Kat_L7e
+            Case "L" : item.DmvKategoria = eDmvKategoria.L
+            Case "L1e" : item.DmvKategoria = eDmvKategoria.L1e
+            Case "L2e" : item.DmvKategoria = eDmvKategoria.L2e
+            Case "L3e" : item.DmvKategoria = eDmvKategoria.L3e
+            Case "L4e" : item.DmvKategoria = eDmvKategoria.L4e
+            Case "L5e" : item.DmvKategoria = eDmvKategoria.L5e
+            Case "L6e" : item.DmvKategoria = eDmvKategoria.L6e
+            Case "L7e" : item.DmvKategoria = eDmvKategoria.L7e
 
-            Case "M1" : item.DmvKategoria = eDmvKategoria.Kat_M1
-            Case "M2" : item.DmvKategoria = eDmvKategoria.Kat_M2
-            Case "M3" : item.DmvKategoria = eDmvKategoria.Kat_M3
+            Case "M1" : item.DmvKategoria = eDmvKategoria.M1
+            Case "M2" : item.DmvKategoria = eDmvKategoria.M2
+            Case "M3" : item.DmvKategoria = eDmvKategoria.M3
 
-            Case "N1" : item.DmvKategoria = eDmvKategoria.Kat_N1
-            Case "N2" : item.DmvKategoria = eDmvKategoria.Kat_N2
-            Case "N3" : item.DmvKategoria = eDmvKategoria.Kat_N3
+            Case "N1" : item.DmvKategoria = eDmvKategoria.N1
+            Case "N2" : item.DmvKategoria = eDmvKategoria.N2
+            Case "N3" : item.DmvKategoria = eDmvKategoria.N3
 
-            Case "O1" : item.DmvKategoria = eDmvKategoria.Kat_O1
-            Case "O2" : item.DmvKategoria = eDmvKategoria.Kat_O2
-            Case "O3" : item.DmvKategoria = eDmvKategoria.Kat_O3
-            Case "O4" : item.DmvKategoria = eDmvKategoria.Kat_O4
+            Case "O1" : item.DmvKategoria = eDmvKategoria.O1
+            Case "O2" : item.DmvKategoria = eDmvKategoria.O2
+            Case "O3" : item.DmvKategoria = eDmvKategoria.O3
+            Case "O4" : item.DmvKategoria = eDmvKategoria.O4
             Case Else
-                item.DmvKategoria = eDmvKategoria.Kat_M1
+                item.DmvKategoria = eDmvKategoria.M1
         End Select
 
         ' Unknown or empty codes default to Paragraf_3_1.
         Select Case VfpDbf.dan3
             Case "A"
-                item.DmvDanovnikPar3 = eDmvParagraf3dan.Paragraf_3_1
+                item.DmvDanovnikPar3 = eDmvParagraf3dan.A
             Case "B"
-                item.DmvDanovnikPar3 = eDmvParagraf3dan.Paragraf_3_2
+                item.DmvDanovnikPar3 = eDmvParagraf3dan.B
             Case "C"
-                item.DmvDanovnikPar3 = eDmvParagraf3dan.Paragraf_3_3
+                item.DmvDanovnikPar3 = eDmvParagraf3dan.C
             Case "D"
-                item.DmvDanovnikPar3 = eDmvParagraf3dan.Paragraf_3_4
+                item.DmvDanovnikPar3 = eDmvParagraf3dan.D
             Case "E"
-                item.DmvDanovnikPar3 = eDmvParagraf3dan.Paragraf_3_5
+                item.DmvDanovnikPar3 = eDmvParagraf3dan.E
             Case Else
-                item.DmvDanovnikPar3 = eDmvParagraf3dan.Paragraf_3_1
+                item.DmvDanovnikPar3 = eDmvParagraf3dan.A
         End Select
 
         ' Empty and unknown codes both give NEURCENE.
         Select Case VfpDbf.oslob4_1
             Case ""
-                item.DmvOslobodeniePar4 = eDmvParagraf4oslob.NEURCENE
+                item.DmvOslobodeniePar4 = eDmvParagraf4oslob.Žiadny
             Case "B"
-                item.DmvOslobodeniePar4 = eDmvParagraf4oslob.Paragraf_4_1b
+                item.DmvOslobodeniePar4 = eDmvParagraf4oslob.B
             Case "C"
-                item.DmvOslobodeniePar4 = eDmvParagraf4oslob.Paragraf_4_2
+                item.DmvOslobodeniePar4 = eDmvParagraf4oslob.C
             Case "D"
-                item.DmvOslobodeniePar4 = eDmvParagraf4oslob.Paragraf_4_3
+                item.DmvOslobodeniePar4 = eDmvParagraf4oslob.D
             Case Else
-                item.DmvOslobodeniePar4 = eDmvParagraf4oslob.NEURCENE
+                item.DmvOslobodeniePar4 = eDmvParagraf4oslob.Žiadny
         End Select
 
         uow.CommitChanges()
@@ -311,11 +311,11 @@ Partial Public Class FixedAssetVfpImport
     Private Function InePZhlavicka(ByVal uow As UnitOfWorkEcoSun, ByVal mInePZsaldo As tSaldo, ByVal mVfpInePZ As Dbf.Import.Ju_Ine_PZ_E) As tSaldo
         ' Any value other than "Z" is treated as a receivable.
         If (mVfpInePZ.pz = "Z") Then
-            mInePZsaldo.Agenda = eSaldoAgenda.InePozickyZavazkyPrijate
-            mInePZsaldo.Typ = eTypNorritec.InePozickyZavazkyPrijate
+            mInePZsaldo.Agenda = eSaldoAgenda.InéZaväzky
+            mInePZsaldo.Typ = eTypNorritec.Záväzky
         Else
-            mInePZsaldo.Agenda = eSaldoAgenda.InePozickyPohladavkyPrijate
-            mInePZsaldo.Typ = eTypNorritec.InePozickyPohladavkyPrijate
+            mInePZsaldo.Agenda = eSaldoAgenda.InéPohľadávky
+            mInePZsaldo.Typ = eTypNorritec.Pohľadávky
         End If
 
         mInePZsaldo.CisloOP = mVfpInePZ.cis_pz.ToString()
@@ -326,15 +326,15 @@ Partial Public Class FixedAssetVfpImport
         mInePZsaldo.DatumSplatnosti = mVfpInePZ.datum
 
         Select Case mVfpInePZ.forma
-            Case "HOT" : mInePZsaldo.FormaUhrady = eFormaUhrady.Hotovost
-            Case "PP" : mInePZsaldo.FormaUhrady = eFormaUhrady.Prevodom
-            Case "DOB" : mInePZsaldo.FormaUhrady = eFormaUhrady.Dobierka
+            Case "HOT" : mInePZsaldo.FormaUhrady = eFormaUhrady.HOT
+            Case "PP" : mInePZsaldo.FormaUhrady = eFormaUhrady.PP
+            Case "DOB" : mInePZsaldo.FormaUhrady = eFormaUhrady.DOB
             Case "IP" : mInePZsaldo.FormaUhrady = eFormaUhrady.Inkaso
-            Case "ZAP" : mInePZsaldo.FormaUhrady = eFormaUhrady.Zaplatento
+            Case "ZAP" : mInePZsaldo.FormaUhrady = eFormaUhrady.ZAP
             Case "INA" : mInePZsaldo.FormaUhrady = eFormaUhrady.Iná
             ' Unknown or empty codes default to Prevodom.
             Case Else
-                mInePZsaldo.FormaUhrady = eFormaUhrady.Prevodom
+                mInePZsaldo.FormaUhrady = eFormaUhrady.PP
         End Select
 
         ' An empty cbu leaves the current organization as it is.
@@ -342,9 +342,9 @@ Partial Public Class FixedAssetVfpImport
 
         ' Categories are keyed by kind, unset movement type and the numeric value of typpz.
         ' For example, "03" and "3" both give order 3.
-        mInePZsaldo.Kategoria1 = uow.FindObject(Of tKategoriaDokladu)(CriteriaOperator.Parse($"{NameOf(tKategoriaDokladu.Kategoria)}=? and {NameOf(tKategoriaDokladu.TypPohybu)}=? and {NameOf(tKategoriaDokladu.PoradieRiadku)}=?", eKategoriaDokladu.InePohladavkyZavazky, DocumentKind.Nenastavene, mVfpInePZ.typpz.ToDecimal))
+        mInePZsaldo.Kategoria1 = uow.FindObject(Of tKategoriaDokladu)(CriteriaOperator.Parse($"{NameOf(tKategoriaDokladu.Kategoria)}=? and {NameOf(tKategoriaDokladu.TypPohybu)}=? and {NameOf(tKategoriaDokladu.iPoradieRiadku)}=?", eKategoriaDokladu.InePohladavkyZavazky, DocumentKind.Nenastavene, mVfpInePZ.typpz.ToDecimal))
         If (mInePZsaldo.Kategoria1 Is Nothing) Then
-            Dim katDokladu = New tKategoriaDokladu(uow) With {.Kategoria = eKategoriaDokladu.InePohladavkyZavazky, .TypPohybu = DocumentKind.Nenastavene, .PoradieRiadku = mVfpInePZ.typpz.ToDecimal()}
+            Dim katDokladu = New tKategoriaDokladu(uow) With {.Kategoria = eKategoriaDokladu.InePohladavkyZavazky, .TypPohybu = DocumentKind.Nenastavene, .iPoradieRiadku = mVfpInePZ.typpz.ToDecimal()}
             ' Here typpz is matched as text, so a code such as "3" gets no name. Codes not
             ' listed also leave Nazov empty.
             Select Case mVfpInePZ.typpz

@@ -138,13 +138,13 @@ Partial Public Class FixedAssetVfpImport
             Case "B"
                 nKodAgendy = eJUagenda.Banka
             Case "+P"
-                nKodAgendy = eJUagenda.Prijem
+                nKodAgendy = eJUagenda.PriebeznaPolozka
             Case "-P"
-                nKodAgendy = eJUagenda.Prijem
+                nKodAgendy = eJUagenda.PriebeznaPolozka
             Case "+S"
-                nKodAgendy = eJUagenda.Staly_pokl
+                nKodAgendy = eJUagenda.SocialnyFond
             Case "-S"
-                nKodAgendy = eJUagenda.Staly_pokl
+                nKodAgendy = eJUagenda.SocialnyFond
         End Select
 
         'agenda
@@ -170,11 +170,11 @@ Partial Public Class FixedAssetVfpImport
             'Priajem vydaej
             If Not d.prijem = 0 Then
                 ' A record with both amounts nonzero counts as a receipt here.
-                DennikDoklad.PV = ePoklPohyb.Prijem
+                DennikDoklad.PV = ePoklPohyb.Príjem
             ElseIf Not d.vydaj = 0 Then
-                DennikDoklad.PV = ePoklPohyb.Vydaj
+                DennikDoklad.PV = ePoklPohyb.Výdaj
             Else
-                DennikDoklad.PV = ePoklPohyb.Nezadany
+                DennikDoklad.PV = ePoklPohyb.Nič
             End If
 
             DennikDoklad.Zaznam = d.Zaznam
@@ -469,8 +469,8 @@ Partial Public Class FixedAssetVfpImport
         ' for receipts and one for expenses.
         If Agenda.Kod = eJUagenda.Pokladna Then
 
-            If DennikDoklad.PV = ePoklPohyb.Prijem And Agenda.PrijemDruhDokladu Is Nothing Then Agenda.PrijemDruhDokladu = druhdokladu
-            If DennikDoklad.PV = ePoklPohyb.Vydaj And Agenda.VydajDruhDokladu Is Nothing Then Agenda.VydajDruhDokladu = druhdokladu
+            If DennikDoklad.PV = ePoklPohyb.Príjem And Agenda.PrijemDruhDokladu Is Nothing Then Agenda.PrijemDruhDokladu = druhdokladu
+            If DennikDoklad.PV = ePoklPohyb.Výdaj And Agenda.VydajDruhDokladu Is Nothing Then Agenda.VydajDruhDokladu = druhdokladu
         End If
 
         ' A bank agenda only gets a receipt default, whatever the direction of the document.

@@ -38,11 +38,11 @@ Partial Public Class FixedAssetVfpImport
                     d1.AgendaDennik = a1
                     d1.WriteLog = False
                     If d.prijem <> 0 Then
-                        d1.PV = ePoklPohyb.Prijem
+                        d1.PV = ePoklPohyb.Príjem
                         d1.DruhDokladu = a1.PrijemDruhDokladu
                         d1.Zaznam = "VFPsfPRI"
                     ElseIf d.vydaj <> 0 Then
-                        d1.PV = ePoklPohyb.Vydaj
+                        d1.PV = ePoklPohyb.Výdaj
                         d1.DruhDokladu = a1.VydajDruhDokladu
                         d1.Zaznam = "VFPsfVYD"
                     Else
@@ -239,12 +239,12 @@ Partial Public Class FixedAssetVfpImport
             Case "O"
                 o.PrijemVydaj = eJUprijmyVydavky.Vydaj
             Case "P"
-                o.PrijemVydaj = eJUprijmyVydavky.Priebezna
+                o.PrijemVydaj = eJUprijmyVydavky.PriebeznaPolozka
             Case "V"
                 o.PrijemVydaj = eJUprijmyVydavky.VyrovnavaciaPolozka
             Case "R"
                 o.StlpecPohybu = eJUpohyb.Riadok41SumarPodlaDohod
-                o.PrijemVydaj = eJUprijmyVydavky.Obidve
+                o.PrijemVydaj = eJUprijmyVydavky.Oboje
             Case Else
         End Select
         uow.CommitChanges()
@@ -261,9 +261,9 @@ Partial Public Class FixedAssetVfpImport
         ' variants share one agenda.
         Select Case d.agenda
             Case "P"
-                agenda = eJUagenda.Prioritna
+                agenda = eJUagenda.Pokladna
             Case "B"
-                agenda = eJUagenda.Bezbazovy
+                agenda = eJUagenda.Banka
             Case "+P"
                 agenda = eJUagenda.PriebeznaPolozka
             Case "-P"

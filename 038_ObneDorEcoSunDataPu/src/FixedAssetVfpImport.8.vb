@@ -139,7 +139,7 @@ Partial Public Class FixedAssetVfpImport
                 rDph.CisloDokladu = CLng(vfp.cdok)
                 rDph.CisloKV = vfp.cdok
                 rDph.DruhDokladu = DajObjekt(Of tDruhUctDokladu)("Druh", vfp.ddu, uow, False)
-                rDph.AgendaDokladu = eAgendaDokladuDPH.JuZuct
+                rDph.AgendaDokladu = eAgendaDokladuDPH.PeňažnýDenník
                 If vfp.sc_dphv <> 0 Then
                     ' The rate object is taken from the application's current basic rate, not
                     ' from the source row. A missing rate is created.
@@ -151,7 +151,7 @@ Partial Public Class FixedAssetVfpImport
                         rDph.DphSadzba = percento
 
                     End If
-                    rDph.TypDph = eDphTyp.Zakladne
+                    rDph.TypDph = eDphTyp.Základná
                 End If
                 If vfp.sc_d24v <> 0 Then
                     rDph.DphSadzba = DajObjekt(Of tDphSadzba)("Percento", uow.AplikaciaDataEcoSun.ZakladnaSadzbaDPH, uow, True)
@@ -162,7 +162,7 @@ Partial Public Class FixedAssetVfpImport
                         rDph.DphSadzba = percento
 
                     End If
-                    rDph.TypDph = eDphTyp.Zakladne
+                    rDph.TypDph = eDphTyp.Základná
                 End If
                 If vfp.sc_dphm <> 0 Then
                     rDph.DphSadzba = DajObjekt(Of tDphSadzba)("Percento", uow.AplikaciaDataEcoSun.ZnizenaSadzbaDPH, uow, True)
@@ -173,7 +173,7 @@ Partial Public Class FixedAssetVfpImport
                         rDph.DphSadzba = percento
 
                     End If
-                    rDph.TypDph = eDphTyp.Znizene
+                    rDph.TypDph = eDphTyp.Znížená
                 End If
                 If vfp.sc_dm24 <> 0 Then
                     rDph.DphSadzba = DajObjekt(Of tDphSadzba)("Percento", uow.AplikaciaDataEcoSun.ZnizenaSadzbaDPH, uow, True)
@@ -184,7 +184,7 @@ Partial Public Class FixedAssetVfpImport
                         rDph.DphSadzba = percento
 
                     End If
-                    rDph.TypDph = eDphTyp.Znizene
+                    rDph.TypDph = eDphTyp.Znížená
                 End If
                 If vfp.sc_dm25 <> 0 Then
                     rDph.DphSadzba = DajObjekt(Of tDphSadzba)("Percento", uow.AplikaciaDataEcoSun.ZnizenaSadzbaDPH, uow, True)
@@ -195,7 +195,7 @@ Partial Public Class FixedAssetVfpImport
                         rDph.DphSadzba = percento
 
                     End If
-                    rDph.TypDph = eDphTyp.Znizene
+                    rDph.TypDph = eDphTyp.Znížená
                 End If
                 ' A row with no VAT in any column gets a 0 % rate, created if missing, and is
                 ' typed as not subject to VAT.
@@ -208,7 +208,7 @@ Partial Public Class FixedAssetVfpImport
                         rDph.DphSadzba = percento
 
                     End If
-                    rDph.TypDph = eDphTyp.NeviaziciSaNaDph
+                    rDph.TypDph = eDphTyp.Nulová
                 End If
 
 

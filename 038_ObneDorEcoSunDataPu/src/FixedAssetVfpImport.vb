@@ -62,7 +62,7 @@ Partial Public Class FixedAssetVfpImport
     ' already set is kept.
     If FenrevelObneDorCesta.IsEmpty() Then
       Dim loHelper As New DbfImportHelper
-      Dim loPar As New ImpNetRozne With {.CoRobim = eImpNetRozne.FenrevelCesta}
+      Dim loPar As New ImpNetRozne With {.CoRobim = eImpNetRozne.ju_paruc}
       loHelper.Parametre = loPar
       ' The path comes back in NavratText of the helper's parameter object.
       ImportDbf(JuCestaCisel, "ju_paruc.dbf", GetType(ImpNetRozne), String.Empty, loHelper, Nothing, False, False)
@@ -140,13 +140,13 @@ Partial Public Class FixedAssetVfpImport
         ' header.
         Select Case row.Table.TableName
           Case "ju_dennik.dbf"
-            ImportPenaznyDennikJU(row, uow)
+            ImportPenaznyDennik(row, uow)
           Case "ju_denpol.dbf"
             ImportPenaznyDennikPolRozuctovanie(row, uow)
           Case "ju_soc_fond.dbf"
             ImportPenaznyDennikSocialnyFond(row, uow)
           Case Else
-            ImportPenaznyDennikJU(row, uow)
+            ImportPenaznyDennik(row, uow)
         End Select
 
       Case GetType(tPenaznyDennikRozuctovanie)
@@ -212,7 +212,7 @@ Partial Public Class FixedAssetVfpImport
   Public Overrides Sub ImportLicenciiPocet()
     ' import poctu licencii zo suboru kluc.lic
     Dim loHelper As New DbfImportHelper
-    Dim loPar As New ImpNetRozne With {.CoRobim = eImpNetRozne.KluceAplikacie}
+    Dim loPar As New ImpNetRozne With {.CoRobim = eImpNetRozne.kluc}
     loHelper.Parametre = loPar
     ' The licence file sits in the year-independent code-list folder.
     ImportDbf(JuCestaCiselRoot, "kluc.lic", GetType(ImpNetRozne), String.Empty, loHelper, Nothing, False, False)

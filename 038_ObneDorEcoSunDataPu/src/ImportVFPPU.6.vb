@@ -110,7 +110,7 @@ Partial Public Class ImportVfpPU
                 t1000.CisloDokladu = Convert.ToInt64(oImportRec.cdok)
                 t1000.CisloKV = CStr(oImportRec.cdok)
                 t1000.DruhDokladu = DajObjekt(Of tDruhUctDokladu)("Druh", oImportRec.ddu, uow, False)
-                t1000.AgendaDokladu = eAgendaDokladuDPH.eAgDoklPU
+                t1000.AgendaDokladu = eAgendaDokladuDPH.Denník
                 ' These rate blocks run in order, and each non-zero VAT column overwrites the rate
                 ' and type. A row with both basic and reduced VAT ends up with the reduced rate.
                 ' The percentage comes from the application's current basic or reduced rate, not
@@ -126,7 +126,7 @@ Partial Public Class ImportVfpPU
                         t1000.DphSadzba = xSadzba
                     Else
                     End If
-                    t1000.TypDph = eDphTyp.eDphZaklad
+                    t1000.TypDph = eDphTyp.Základná
                 End If
 
                 If Not oImportRec.sc_d24v = 0 Then
@@ -138,7 +138,7 @@ Partial Public Class ImportVfpPU
                         t1000.DphSadzba = xSadzba
                     Else
                     End If
-                    t1000.TypDph = eDphTyp.eDphZaklad
+                    t1000.TypDph = eDphTyp.Základná
                 End If
 
                 If Not oImportRec.sc_dphm = 0 Then
@@ -150,7 +150,7 @@ Partial Public Class ImportVfpPU
                         t1000.DphSadzba = xSadzba
                     Else
                     End If
-                    t1000.TypDph = eDphTyp.eDphZnizenaPrvaSadzba
+                    t1000.TypDph = eDphTyp.Znížená
                 End If
                 If Not oImportRec.sc_dm24 = 0 Then
                     t1000.DphSadzba = DajObjekt(Of tDphSadzba)("Percento", (CType(uow, UnitOfWorkEcoSun)).AplikaciaDataEcoSun.ZnizenaSadzbaDPH, uow, True)
@@ -161,7 +161,7 @@ Partial Public Class ImportVfpPU
                         t1000.DphSadzba = xSadzba
                     Else
                     End If
-                    t1000.TypDph = eDphTyp.eDphZnizenaPrvaSadzba
+                    t1000.TypDph = eDphTyp.Znížená
                 End If
                 If Not oImportRec.sc_dm25 = 0 Then
                     t1000.DphSadzba = DajObjekt(Of tDphSadzba)("Percento", (CType(uow, UnitOfWorkEcoSun)).AplikaciaDataEcoSun.ZnizenaSadzbaDPH, uow, True)
@@ -172,7 +172,7 @@ Partial Public Class ImportVfpPU
                         t1000.DphSadzba = xSadzba
                     Else
                     End If
-                    t1000.TypDph = eDphTyp.eDphZnizenaPrvaSadzba
+                    t1000.TypDph = eDphTyp.Znížená
                 End If
 
                 ' When every VAT column is zero, the record gets a 0% rate and the exempt type,
@@ -186,7 +186,7 @@ Partial Public Class ImportVfpPU
                         t1000.DphSadzba = xSadzba
                     Else
                     End If
-                    t1000.TypDph = eDphTyp.eDphOsvobodene
+                    t1000.TypDph = eDphTyp.Nulová
                 End If
 
                 t1000.DatumVykaz = oImportRec.datum
@@ -201,7 +201,7 @@ Partial Public Class ImportVfpPU
                 t1000.DphPredOdpoctom = oImportRec.sc_dphm + oImportRec.sc_dm24 + oImportRec.sc_dm25 + oImportRec.sc_dphv + oImportRec.sc_d24v
                 t1000.CelkomPredOdpoctom = oImportRec.sum_bez0 + oImportRec.sum_bezm + oImportRec.sum_b24 + oImportRec.sum_b25 + oImportRec.sum_bezv + oImportRec.sum_b24v + oImportRec.sc_dphm + oImportRec.sc_dm24 + oImportRec.sc_dm25 + oImportRec.sc_dphv + oImportRec.sc_d24v
 
-                t1000.CharakterPolozky = eCharakterPolozkyDph.eNormal
+                t1000.CharakterPolozky = eCharakterPolozkyDph.Základná
                 t1000.Dobropis = oImportRec.dobrop
 
                 ' Value "3" in spv marks a coefficient record. Reporting amounts are the base and

@@ -34,7 +34,7 @@ Partial Public Class ImportVfpPU
 
 
     If dbObject.typ_dim = "DHIM" Then
-      Majetok.Typ = eMajetokTyp.OdpisovaneHIM
+      Majetok.Typ = eMajetokTyp.Hmotný
     Else
       Majetok.Typ = eMajetokTyp.OdpisovaneDHIM
     End If
@@ -120,7 +120,7 @@ Partial Public Class ImportVfpPU
 
 
     If dbObject.typ_im = "HIM" Then
-      Majetok.Typ = eMajetokTyp.OdpisovaneHIM
+      Majetok.Typ = eMajetokTyp.Hmotný
     Else
       Majetok.Typ = eMajetokTyp.OdpisovaneDHIM
     End If
@@ -128,27 +128,27 @@ Partial Public Class ImportVfpPU
 
 
     Select Case dbObject.odptyp
-      Case "R" : Majetok.VfpDanovyOdpis = eMajetokOdpis.Rovnomerny
-      Case "Z" : Majetok.VfpDanovyOdpis = eMajetokOdpis.Zrychleny
+      Case "R" : Majetok.VfpDanovyOdpis = eMajetokOdpis.Rovnomerný
+      Case "Z" : Majetok.VfpDanovyOdpis = eMajetokOdpis.Zrýchlený
       Case "M" : Majetok.VfpDanovyOdpis = eMajetokOdpis.Mimoriadny
     End Select
 
     Select Case dbObject.odptypuct
-      Case "R" : Majetok.VfpUctovnyOdpis = eMajetokOdpis.Rovnomerny
-      Case "Z" : Majetok.VfpUctovnyOdpis = eMajetokOdpis.Zrychleny
+      Case "R" : Majetok.VfpUctovnyOdpis = eMajetokOdpis.Rovnomerný
+      Case "Z" : Majetok.VfpUctovnyOdpis = eMajetokOdpis.Zrýchlený
       Case "M" : Majetok.VfpUctovnyOdpis = eMajetokOdpis.Mimoriadny
     End Select
 
     If dbObject.to1dan = "P" Then
-      Majetok.VfpDanovyOdpis1rok = eMajetokOdpis1rok.Plny
+      Majetok.VfpDanovyOdpis1rok = eMajetokOdpis1rok.Plnou_čiastkou
     Else
-      Majetok.VfpDanovyOdpis1rok = eMajetokOdpis1rok.Polovicny
+      Majetok.VfpDanovyOdpis1rok = eMajetokOdpis1rok.Alikvotne
     End If
 
     If dbObject.to1uct = "P" Then
-      Majetok.VfpUctovnyOdpis1rok = eMajetokOdpis1rok.Plny
+      Majetok.VfpUctovnyOdpis1rok = eMajetokOdpis1rok.Plnou_čiastkou
     Else
-      Majetok.VfpUctovnyOdpis1rok = eMajetokOdpis1rok.Polovicny
+      Majetok.VfpUctovnyOdpis1rok = eMajetokOdpis1rok.Alikvotne
     End If
 
     Dim skupina As tDanovaOdpisSkupinaMajetok
@@ -371,8 +371,8 @@ Partial Public Class ImportVfpPU
 
         ' The yearly accounting charge and correction are sums over the card's monthly entries
         ' for that year.
-        rocny_od.OdpisUctovny = (From x In MonthlyDepreciation.Karta.OdpisyMesacne Where x.Rok = MonthlyDepreciation.Rok Select x.OdpisUctovny).Sum
-        rocny_od.KorekciaOpravkyVyradenieUctovne = (From x In MonthlyDepreciation.Karta.OdpisyMesacne Where x.Rok = MonthlyDepreciation.Rok Select x.KorekciaOpravkyVyradenieUctovne).Sum
+        rocny_od.OdpisUctovny = (From x As tOdpisMesacnyMajetok In MonthlyDepreciation.Karta.OdpisyMesacne Where x.Rok = MonthlyDepreciation.Rok Select x.OdpisUctovny).Sum
+        rocny_od.KorekciaOpravkyVyradenieUctovne = (From x As tOdpisMesacnyMajetok In MonthlyDepreciation.Karta.OdpisyMesacne Where x.Rok = MonthlyDepreciation.Rok Select x.KorekciaOpravkyVyradenieUctovne).Sum
         rocny_od.OpravkyUctovne = MonthlyDepreciation.OpravkyUctovne
         rocny_od.ZostatokUctovny = MonthlyDepreciation.ZostatokUctovny
 

@@ -32,27 +32,27 @@ Partial Public Class ImportVfpPU
         ' unchanged: the default on a new record, the earlier value on an existing one.
         Select Case recvfp.poh_hod
             Case "ZAR"
-                item.Typ = eTypPohybuMajetok.zarad
+                item.Typ = eTypPohybuMajetok.Zaradenie
             Case "ZVY1"
-                item.Typ = eTypPohybuMajetok.naht
+                item.Typ = eTypPohybuMajetok.ZvysenieCeny
             Case "ZVYS"
-                item.Typ = eTypPohybuMajetok.naht
+                item.Typ = eTypPohybuMajetok.ZvysenieCeny
             Case "VYR"
-                item.Typ = eTypPohybuMajetok.vyrad
+                item.Typ = eTypPohybuMajetok.Vyradenie
             Case "VYRC"
-                item.Typ = eTypPohybuMajetok.vyrad_chyb
+                item.Typ = eTypPohybuMajetok.CiastocneVyradenie
             Case "SKOD"
-                item.Typ = eTypPohybuMajetok.inventuraSchodok
+                item.Typ = eTypPohybuMajetok.ZnizenieCeny
             Case "ZVYP"
-                item.Typ = eTypPohybuMajetok.naht
+                item.Typ = eTypPohybuMajetok.ZvysenieCeny
             Case "ZARS"
-                item.Typ = eTypPohybuMajetok.presun
+                item.Typ = eTypPohybuMajetok.ZmenaOdpisovejSkupiny
             Case "ZNIZ"
-                item.Typ = eTypPohybuMajetok.inventuraSchodok
+                item.Typ = eTypPohybuMajetok.ZnizenieCeny
             Case "ZNIP"
-                item.Typ = eTypPohybuMajetok.inventuraSchodok
+                item.Typ = eTypPohybuMajetok.ZnizenieCeny
             Case "ZMRO"
-                item.Typ = eTypPohybuMajetok.znizenieRocnehoOdpisu
+                item.Typ = eTypPohybuMajetok.ZmrazenieRocnehoOdpisu
         End Select
 
 
@@ -63,7 +63,7 @@ Partial Public Class ImportVfpPU
         item = DajObjekt(Of tDruhPohybuMajetok)(NameOf(tDruhPohybuMajetok.Kod), "50", uow, True)
         ' nastavenia
         If item.NovyZaznam Then
-            item.Typ = eTypPohybuMajetok.znizenieRocnehoOdpisu
+            item.Typ = eTypPohybuMajetok.ZmrazenieRocnehoOdpisu
             item.Nazov = "Zmrazenie ročného odpisu"
         End If
 
@@ -96,9 +96,9 @@ Partial Public Class ImportVfpPU
         item.Nazov = recvfp.nazov_d + recvfp.nazov_p
         ' Any value other than "HIM" becomes NIM, including an empty one.
         If recvfp.typ_im = "HIM" Then
-            item.Typ = eMajetokTyp.HIM
+            item.Typ = eMajetokTyp.Hmotný
         Else
-            item.Typ = eMajetokTyp.NIM
+            item.Typ = eMajetokTyp.Nehmotný
         End If
         ' Depreciation groups are compared as text. A group missing from either table falls back
         ' to group 1.
@@ -175,8 +175,8 @@ Partial Public Class ImportVfpPU
             item.DmvKombinovanaDoprava = False
         End If
         ' Body types other than BA to BD become NN.
-        item.DruhKaroserie = If(recvfp.karoseria = "BA", eDmvDruhKaroserie.BA, If(recvfp.karoseria = "BB", eDmvDruhKaroserie.BB, If(recvfp.karoseria = "BC", eDmvDruhKaroserie.BC, If(recvfp.karoseria = "BD", eDmvDruhKaroserie.BD, eDmvDruhKaroserie.NN))))
-        item.TypHnacichNaprav = If(recvfp.pruzenie = "vzduch", eDmvTypHnacichNaprav.vzduc, If(recvfp.pruzenie = "ine", eDmvTypHnacichNaprav.ine, eDmvTypHnacichNaprav.NN))
+        item.DruhKaroserie = If(recvfp.karoseria = "BA", eDmvDruhKaroserie.BA, If(recvfp.karoseria = "BB", eDmvDruhKaroserie.BB, If(recvfp.karoseria = "BC", eDmvDruhKaroserie.BC, If(recvfp.karoseria = "BD", eDmvDruhKaroserie.BD, eDmvDruhKaroserie.Neurčené))))
+        item.TypHnacichNaprav = If(recvfp.pruzenie = "vzduch", eDmvTypHnacichNaprav.VzduchovéPruženie, If(recvfp.pruzenie = "ine", eDmvTypHnacichNaprav.InýSystémPruženia, eDmvTypHnacichNaprav.Neurčené))
         Select Case recvfp.kategdruh
             Case "L"
                 item.DmvKategoria = eDmvKategoria.L
@@ -236,7 +236,7 @@ Partial Public Class ImportVfpPU
         Select Case recvfp.oslob4_1
             ' An empty exemption code and an unknown one both give NN.
             Case ""
-                item.DmvOslobodeniePar4 = eDmvParagraf4oslob.NN
+                item.DmvOslobodeniePar4 = eDmvParagraf4oslob.Žiadny
             Case "B"
                 item.DmvOslobodeniePar4 = eDmvParagraf4oslob.B
             Case "C"
@@ -244,7 +244,7 @@ Partial Public Class ImportVfpPU
             Case "D"
                 item.DmvOslobodeniePar4 = eDmvParagraf4oslob.D
             Case Else
-                item.DmvOslobodeniePar4 = eDmvParagraf4oslob.NN
+                item.DmvOslobodeniePar4 = eDmvParagraf4oslob.Žiadny
         End Select
         uow.CommitChanges()
     End Sub
@@ -349,13 +349,13 @@ Partial Public Class ImportVfpPU
         ' Agenda values not listed here leave Agenda unchanged.
         Select Case kategoria
             Case 1
-                denn.Agenda = eDennikAgenda.Ucto
+                denn.Agenda = eDennikAgenda.UctovnaDavka
             Case 2
-                denn.Agenda = eDennikAgenda.Ucto
+                denn.Agenda = eDennikAgenda.UctovnaDavka
             Case 3
                 denn.Agenda = eDennikAgenda.Majetok
             Case 4
-                denn.Agenda = eDennikAgenda.Mzdy
+                denn.Agenda = eDennikAgenda.PAM
             Case 10
                 denn.Agenda = eDennikAgenda.Sklady
             Case 11

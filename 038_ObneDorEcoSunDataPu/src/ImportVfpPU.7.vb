@@ -53,9 +53,9 @@ Partial Public Class ImportVfpPU
         ' Only an uppercase "P" is a receipt. Any other value, including empty, becomes an
         ' expense.
         If vfpPok.pv = "P" Then
-            PokladnicnyDoklad.PV = ePoklPohyb.Prijem
+            PokladnicnyDoklad.PV = ePoklPohyb.Príjem
         Else
-            PokladnicnyDoklad.PV = ePoklPohyb.Vydaj
+            PokladnicnyDoklad.PV = ePoklPohyb.Výdaj
         End If
 
         PokladnicnyDoklad.DruhDokladu = DajObjekt(Of tDruhUctDokladu)("Druh", vfpPok.druh, uow, True)
@@ -584,7 +584,7 @@ Partial Public Class ImportVfpPU
         ElseIf z.kam_zapis = 4 Then
             pred.Modul = eModulPredkontPu.OF
         Else
-            pred.Modul = eModulPredkontPu.Vsetky
+            pred.Modul = eModulPredkontPu.Všetky
         End If
         ' Only "A" writes to the accounting ledger. Every other value, including empty, writes to
         ' the tax one.

@@ -120,9 +120,9 @@ Partial Class ImportVfpPU
         If mparem.zaok_odp = 0 Then
             ' Only a zaok_odp of zero means exact rounding; every other value rounds to whole
             ' crowns.
-            [Global].ZaokruhlenieUctovnychOdpisov = eMajetokZaokruhlovanie.Presneho
+            [Global].ZaokruhlenieUctovnychOdpisov = eMajetokZaokruhlovanie.NaStotiny
         Else
-            [Global].ZaokruhlenieUctovnychOdpisov = eMajetokZaokruhlovanie.NaKoruny
+            [Global].ZaokruhlenieUctovnychOdpisov = eMajetokZaokruhlovanie.NaCele
         End If
 
         'ulozi nastavania

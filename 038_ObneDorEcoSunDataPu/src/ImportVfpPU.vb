@@ -52,7 +52,7 @@ Partial Public Class ImportVfpPU
             Dim DbfImportHelper As New DbfImportHelper
 
             Dim ImpNetRozne As New ImpNetRozne
-            ImpNetRozne.CoRobim = eImpNetRozne.otvorcis
+            ImpNetRozne.CoRobim = eImpNetRozne.paruc
             DbfImportHelper.Parametre = ImpNetRozne
             ImportDbf(PuCestaCisel, "paruc.dbf", GetType(ImpNetRozne), String.Empty, DbfImportHelper)
             FenrevelObneDorCesta = CType(DbfImportHelper.Parametre, ImpNetRozne).NavratText
@@ -244,7 +244,7 @@ Partial Public Class ImportVfpPU
         Dim DbfImportHelper As New DbfImportHelper
 
         Dim ImpNetRozne As New ImpNetRozne
-        ImpNetRozne.CoRobim = eImpNetRozne.otvorStredisko
+        ImpNetRozne.CoRobim = eImpNetRozne.kluc
         DbfImportHelper.Parametre = ImpNetRozne
         ' The licence file is read from the code-list folder outside the year.
         ImportDbf(puCestaCiselRoot, "kluc.lic", GetType(ImpNetRozne), String.Empty, DbfImportHelper)
@@ -271,10 +271,10 @@ Partial Public Class ImportVfpPU
         ' passes. The definition is looked up by the file name stored for its own statement
         ' kind.
         If ImportHelper.TypImp = 10 Or ImportHelper.TypImp = 20 Then
-            lVykaz = eUctZavVykaz.Suvaha
+            lVykaz = eUctZavVykaz.Súvaha
             defviazanost = uow.FindObject(Of tUctZavDefinicia)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse("VfpImportSuvaha=?", ktorysklad))
         Else
-            lVykaz = eUctZavVykaz.Vysledovka
+            lVykaz = eUctZavVykaz.Výsledovka
             defviazanost = uow.FindObject(Of tUctZavDefinicia)(PersistentCriteriaEvaluationBehavior.InTransaction, CriteriaOperator.Parse("VfpImportVysledovka=?", ktorysklad))
         End If
 
@@ -344,13 +344,13 @@ Partial Public Class ImportVfpPU
             ' An empty part code counts as assets. Any code other than A, P, H or K leaves the
             ' row unassigned.
             Case String.Empty, "A"
-                riadok.Zaradenie = eUctZavZaradenie.Aktiva
+                riadok.Zaradenie = eUctZavZaradenie.Aktíva
             Case "P"
-                riadok.Zaradenie = eUctZavZaradenie.Pasiva
+                riadok.Zaradenie = eUctZavZaradenie.Pasíva
             Case "H"
-                riadok.Zaradenie = eUctZavZaradenie.Naklady
+                riadok.Zaradenie = eUctZavZaradenie.Náklady
             Case "K"
-                riadok.Zaradenie = eUctZavZaradenie.Vynosy
+                riadok.Zaradenie = eUctZavZaradenie.Výnosy
             Case Else
                 riadok.Zaradenie = eUctZavZaradenie.Nezaradene
         End Select
@@ -414,7 +414,7 @@ Partial Public Class ImportVfpPU
         ' The HS is looked up only when the source value is not empty. Otherwise any HS
         ' already set is kept.
         If Not String.IsNullOrEmpty(lDetial.hs) Then
-            vDetail.HS = DajObjekt(Of tHS)(uow, "Cislo", lDetial.hs, True)
+            vDetail.HS = DajObjekt(Of tHS)("Cislo", lDetial.hs, uow, True)
         End If
 
         vDetail.Popis = lDetial.nazov
@@ -426,7 +426,7 @@ Partial Public Class ImportVfpPU
             Case "+"
                 vDetail.Funkcia = eFunkcia.plus
             Case "-"
-                vDetail.Funkcia = eFunkcia.minus
+                vDetail.Funkcia = eFunkcia.Mínus
             Case Else
                 vDetail.Funkcia = eFunkcia.plus
         End Select

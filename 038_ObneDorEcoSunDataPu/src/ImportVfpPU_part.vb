@@ -32,7 +32,7 @@ Partial Public Class ImportVfpPU
             ' No bank with this number exists locally, so the original-OID mapping for the bank
             ' group is tried. A new bank is created with lockey as its Oid only when both lookups
             ' fail.
-            Dim vysledok As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.Banka, CisloBanka, lockey, True)   ' Import !!!!!!!!!!!
+            Dim vysledok As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.PUBANKA, CisloBanka, lockey, True)   ' Import !!!!!!!!!!!
             band = lOrginalOID.GetObjectByKey(Of tBanka)(uow, lockey)
         End If
         If band Is Nothing Then
@@ -117,7 +117,7 @@ Partial Public Class ImportVfpPU
         Dim lockey As Guid = If(pokl Is Nothing, Guid.NewGuid, pokl.Oid)
         ' 3. pokus o hladanie podľa originalneho oid
         If pokl Is Nothing Then
-            Dim vysledok As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.Pokladna, Cislo, lockey, True)   ' Import !!!!!!!!!!!
+            Dim vysledok As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.PUPOKL, Cislo, lockey, True)   ' Import !!!!!!!!!!!
             pokl = lOrginalOID.GetObjectByKey(Of tPokladna)(uow, lockey)
         End If
         If pokl Is Nothing Then

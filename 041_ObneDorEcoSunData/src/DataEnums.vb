@@ -72,6 +72,8 @@ Public Enum eDennikAgenda 'tabuľka CMax.EK_Dennik POLE ID_Agenda
     <Description("Vyradenie z BVH (ručne)")> VyradenieZBVHRucne = 16
     <Description("Starý denník (neaktívne)")> StaraDennikNeaktivne = 17
     <Description("Všetky agendy okrem PU")> VsetkyAgendyOkremPuP = 99 ' the journal's period dialog: its agenda filter on, none picked
+    ' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
+    Sklady = 18
 End Enum
 
 #Region "VTZ"
@@ -522,6 +524,8 @@ Public Enum eCharakterPolozkyDph
     [JCD] = 80
     ' Named by 014's uPanelGridDPH (r5d).
     <Description("Zľava")> ZlavaDrop = 90
+    ' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
+    ObsahujeMajetokPodlaIFRS = 95
 End Enum
 
 #End Region

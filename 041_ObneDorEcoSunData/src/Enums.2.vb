@@ -83,6 +83,27 @@ Public Enum eJUpohyb
     <Description("Priebežná položka")> PriebeznaPolozka = 40
     <Description("Rozúčtovanie (rozdelenie) položky")> Rozuctovanie = 41
     <Description("Sociálny fond nevykazovaný")> SocialnyFondNevykazovany = 42
+    ' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
+    ' the non-profit chart's names of the same report columns (value = column number)
+    ObecneUpravy = 14
+    CestovneNahrady = 15
+    SkolenieVyskum = 16
+    Reprezentacia = 18
+    SocialnoZdravotne = 19
+    ProjektoveVydavky = 20
+    Pristroje = 21
+    ZnizeniaOprav = 22
+    Elektrina = 23
+    ProjektoveSluzby = 24
+    ProjektoveMaterialy = 25
+    PodlaDohod = 26
+    BezneTransfery = 27
+    Ostatne = 28
+    ZivnostenskePrijmy = 29
+    CuzoveVydavky = 30
+    GrantoveVydavky = 31
+    AkciePodniky = 32
+    Riadok41SumarPodlaDohod = 41
 End Enum
 ''' <summary> Šírka účtovnej osnovy </summary>
 Public Enum eJUTypLicApp

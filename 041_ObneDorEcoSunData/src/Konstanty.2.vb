@@ -348,6 +348,9 @@ Public Enum eUctZavTypDefinicie
     UctZavierkaVFPm = 4
     UctZavierka2021CashFlow = 5
     UctZavierka2021NUJ = 6
+    ' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
+    vln = 7
+    VLN2 = 8
 End Enum
 
 ''' <summary>
@@ -479,12 +482,16 @@ Public Enum eUctZavZaradenie
     Výnosy
     HV = 9
     Vlastný = 10
+    ' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
+    Nezaradene = 11
 End Enum
 
 Public Enum eUctZavStlpec
     Nič = 0
     Brutto = 1
     Korekcia = 2
+    ' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
+    Netto = 3
 End Enum
 
 ''' <summary>
@@ -1024,6 +1031,19 @@ Public Enum eTypPohybuMajetok
     TvorbaOpravnejPolozky = 300
     <System.ComponentModel.Description("Zrušenie opravnej položky k majetku")>
     ZrusenieOpravnejPolozky = 310
+    ' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
+    Aktivacia = 900
+    Nahodilanc_YZ_KV = 901
+    Nalezcnst_INV_YI = 902
+    PocZostatokDanovy = 903
+    PocZostatokDanovySkpMaj = 904
+    Premiestnenie = 905
+    Virtualny = 906
+    VymernaBazaZvysenie_YK_KI = 907
+    VyradenieBezVynofenia = 908
+    ZostatkovaCena = 909
+    ePrevodPrecinenieOdpisok = 910
+    ePrevodPrecineniePripisok = 911
 End Enum
 
 Public Enum eTypVycisleniaSpisu

@@ -147,6 +147,8 @@ Public Enum ePoklPohyb
 	Neurcene = 10
 	PrijemVydaj = 11
 	<ObneDor.Fw.Data.OrderByValue(3)> Prevod = 12 ' r5e: a transfer (EditPenaznyDennikBase)
+	' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
+	ObalovyUcet = 13
 End Enum
 #End Region
 
@@ -245,6 +247,8 @@ Public Enum eMajetokOdpis
 	' Names another version of the program uses (014 r5f callers).
 	Nezvolene = 10
 	Clenenym = 11
+	' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
+	Mimoriadny = 12
 End Enum
 
 Public Enum eMajetokOdpis1rok
@@ -257,6 +261,11 @@ End Enum
 Public Enum eMajetokTyp
 	Hmotný = 0
 	Nehmotný = 1
+	' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
+	OM = 2
+	OdpisovaneDHIM = 3
+	DrobnyHmotny = 4
+	DrobnyNehmotny = 5
 End Enum
 
 Public Enum eMajetokZaokruhlovanie

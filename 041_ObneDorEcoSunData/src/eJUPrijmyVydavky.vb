@@ -12,6 +12,10 @@ Public Enum eJUprijmyVydavky
     <Description("Priebežná položka")> PriebeznaPolozka = 5
     <Description("Sociálny fond nevykazovaný")> SocialnyFondNevykazovany = 6
     <Description("Príjmy aj výdavky")> Oboje = 7 ' r5e: EditPenaznyDennikBase
+    ' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
+    Prijem = 8
+    Vydaj = 9
+    VyrovnavaciaPolozka = 10
 End Enum
 
 ''' <summary>

@@ -8,4 +8,6 @@ Public Enum eKategoriaDokladu
 	Kat4 = 4
 	Kat5 = 5
 	Kat6 = 6
+	' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
+	InePohladavkyZavazky = 7
 End Enum

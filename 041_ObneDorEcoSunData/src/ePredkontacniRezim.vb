@@ -22,6 +22,9 @@ Public Enum eModulPredkontPu
 	' Names another version of the program uses (014 r5f callers).
 	Prijemka = 3
 	Vydajka = 4
+	' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
+	PU = 5
+	[OF] = 6
 End Enum
 
 ''' <summary>

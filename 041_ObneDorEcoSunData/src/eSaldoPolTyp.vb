@@ -11,4 +11,7 @@ Public Enum eSaldoPolTyp
     Vzdy = 6
     Nikdy = 4
     Zapocitat = 5
+    ' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
+    Uctovny = 7
+    Dane = 8
 End Enum

@@ -9,4 +9,8 @@ Public Enum eUplatnitPodlaZnamienka
     AkJeZáporné = -1
     <ComponentModel.Description("Nikdy")>
     Nikdy = -2
+    ' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
+    Aktiva = 2
+    Pasiva = 3
+    Ignorovat = 4
 End Enum
