@@ -60,7 +60,7 @@ Partial Public Class ImportWinJU
 
         Fw.Win.SpolFun.BindXpoTextEdit(Me.BButtonAdresaWinOasis, NameOf(Data.ImportVfp.ImportVfpEcosunParametre.Cesta), Me.EditObject)
 
-        Fw.Win.SpolFun.BindXpoTextEdit((Me.BTextEditCisloFaPreImport), NameOf(Data.ImportVfp.ImportVfpEcosunParametre.CisloPreImportMajetok), EditObject)
+        Fw.Win.SpolFun.BindXpoTextEdit((Me.BTextEditCisloFaPreImport), NameOf(ImportVfpJU.ImportVfpEcosunJUParametre.CisloPreImportMajetok), EditObject)
 
         Fw.Win.SpolFun.BindXpoCheckEdit(Me.BCheckEditLogujLenChyby, NameOf(Data.ImportVfp.ImportVfpEcosunParametre.LogujLenChyby), Me.EditObject)
         Fw.Win.SpolFun.BindXpoCheckEdit(Me.BCheckEditPokracovatNapriekChybe, NameOf(Data.ImportVfp.ImportVfpEcosunParametre.PokracovatNapriekChybe), Me.EditObject)
@@ -76,33 +76,33 @@ Partial Public Class ImportWinJU
 
     Protected Overrides Sub InitButtons()
         ' The first arguments run from 1 to 19 in the order of these calls.
-        Me.btnVlastnaFirma.Init(1, "EcoParFirmy", Me.Uow, AddressOf Me.ImportujVlastnuOrganizaciu, 0)
-        Me.btnUzivatelia.Init(2, "EcoUzivatelia", Me.Uow, AddressOf Me.BImportuj, 5)
-        Me.btnHS.Init(3, "EcoHS", Me.Uow, AddressOf Me.BImportujSun, 4)
+        Me.btnVlastnaFirma.Init(1, "EcoParFirmy", Me.Uow, AddressOf Me.ImportujVlastnuOrganizaciu, 0, Nothing)
+        Me.btnUzivatelia.Init(2, "EcoUzivatelia", Me.Uow, AddressOf Me.BImportuj, 5, Nothing)
+        Me.btnHS.Init(3, "EcoHS", Me.Uow, AddressOf Me.BImportujSun, 4, Nothing)
 
         ' The year-bound groups (movements, day parameters, agendas, journal, VAT, social fund,
         ' other receivables and payables, recalculations) use InitRocna, while companies, users
         ' and codebooks use Init.
-        Me.btnPohyby.InitRocna(4, "JuPohyby", Me.Uow, AddressOf Me.BImportuj, 23)
-        Me.btnDruhyDok.Init(5, "EcoDruhyDokladov", Me.Uow, AddressOf Me.BImportujSun, 7)
-        Me.btnZakazky.Init(6, "EcoZakazky", Me.Uow, AddressOf Me.BImportujSun, 9)
-        Me.btnOrgJed.Init(7, "EcoOrgJed", Me.Uow, AddressOf Me.BImportujSun, 3)
-        Me.btnSkupPartnerov.Init(8, "EcoSkupPart", Me.Uow, AddressOf Me.BImportujSun, 2)
-        Me.btnDodod.Init(9, "EcoOrganizacie", Me.Uow, AddressOf Me.BImportujSun, 1)
+        Me.btnPohyby.InitRocna(4, "JuPohyby", Me.Uow, AddressOf Me.BImportuj, 23, Nothing)
+        Me.btnDruhyDok.Init(5, "EcoDruhyDokladov", Me.Uow, AddressOf Me.BImportujSun, 7, Nothing)
+        Me.btnZakazky.Init(6, "EcoZakazky", Me.Uow, AddressOf Me.BImportujSun, 9, Nothing)
+        Me.btnOrgJed.Init(7, "EcoOrgJed", Me.Uow, AddressOf Me.BImportujSun, 3, Nothing)
+        Me.btnSkupPartnerov.Init(8, "EcoSkupPart", Me.Uow, AddressOf Me.BImportujSun, 2, Nothing)
+        Me.btnDodod.Init(9, "EcoOrganizacie", Me.Uow, AddressOf Me.BImportujSun, 1, Nothing)
 
-        Me.btnCiselnikyEM.Init(10, "EmCiselniky", Me.Uow, AddressOf Me.BImportuj, 20)
-        Me.btnOdpisovanyEM.Init(11, "EmOdpisovany", Me.Uow, AddressOf Me.BImportuj, 21)
-        Me.btOstatnyEM.Init(12, "EmOstatny", Me.Uow, AddressOf Me.BImportuj, 22)
+        Me.btnCiselnikyEM.Init(10, "EmCiselniky", Me.Uow, AddressOf Me.BImportuj, 20, Nothing)
+        Me.btnOdpisovanyEM.Init(11, "EmOdpisovany", Me.Uow, AddressOf Me.BImportuj, 21, Nothing)
+        Me.btOstatnyEM.Init(12, "EmOstatny", Me.Uow, AddressOf Me.BImportuj, 22, Nothing)
 
-        Me.btnParDen.InitRocna(13, "JuParDen", Me.Uow, AddressOf Me.BImportuj, 24)
-        Me.btnJU_agendy.InitRocna(14, "JuAgendy", Me.Uow, AddressOf Me.BImportuj, 25)
-        Me.btnDennik.InitRocna(15, "JuDennik", Me.Uow, AddressOf Me.BImportuj, 1)
-        Me.btnDph.InitRocna(16, "JuDPH", Me.Uow, AddressOf Me.BImportuj, 12)
-        Me.btnSocialnyFond.InitRocna(17, "JuSocialnyFond", Me.Uow, AddressOf Me.BImportuj, 27)
-        Me.btnInePohladavkyZavazky.InitRocna(18, "InePohladavkyZavazky", Me.Uow, AddressOf Me.BImportuj, 28)
+        Me.btnParDen.InitRocna(13, "JuParDen", Me.Uow, AddressOf Me.BImportuj, 24, Nothing)
+        Me.btnJU_agendy.InitRocna(14, "JuAgendy", Me.Uow, AddressOf Me.BImportuj, 25, Nothing)
+        Me.btnDennik.InitRocna(15, "JuDennik", Me.Uow, AddressOf Me.BImportuj, 1, Nothing)
+        Me.btnDph.InitRocna(16, "JuDPH", Me.Uow, AddressOf Me.BImportuj, 12, Nothing)
+        Me.btnSocialnyFond.InitRocna(17, "JuSocialnyFond", Me.Uow, AddressOf Me.BImportuj, 27, Nothing)
+        Me.btnInePohladavkyZavazky.InitRocna(18, "InePohladavkyZavazky", Me.Uow, AddressOf Me.BImportuj, 28, Nothing)
         ' Recalculations use their own Prepocty handler instead of BImportuj, and pass 0 as the
         ' last argument, like the company import.
-        Me.btnPrepocty.InitRocna(19, "JuPrepocty", Me.Uow, AddressOf Me.Prepocty, 0)
+        Me.btnPrepocty.InitRocna(19, "JuPrepocty", Me.Uow, AddressOf Me.Prepocty, 0, Nothing)
 
         Me.BSimpleButtonVycistiPU.Text = "Vyčistenie tabuliek OASIS, SHOP, PU a JU všetkých rokov"
     End Sub

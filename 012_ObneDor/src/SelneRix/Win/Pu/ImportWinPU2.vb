@@ -27,15 +27,10 @@ Partial Public Class ImportWinPU2
     ''' it. Overrides requires the base ImportWinVfp to declare each of them Overridable or
     ''' MustOverride.
     ''' </summary>
-    Protected Overrides Property strVfpModul As String
-    Protected Overrides Property strVfpPripravaText As String
-    Protected Overrides Property strVfpPripravaDbf As String
-    Protected Overrides Property strVfpModulAdresar As String
 
     ''' <summary>
     ''' Being auto-implemented, this starts at the zero value of eAplikaciaTyp until it is assigned.
     ''' </summary>
-    Protected Overrides Property AplikaciaTyp As eAplikaciaTyp
 
 End Class
 End Namespace
