@@ -401,6 +401,8 @@ Public Enum EnumPravnySubjekt
     <ComponentModel.Description("Organizačná zložka")> <ObneDor.Fw.Data.DescriptionEN("Organization branch")> Organizačná_zložka = 4
     <ComponentModel.Description("Zahraničný zamestnávateľ")> <ObneDor.Fw.Data.DescriptionEN("Foreign employer")> Zahraničný_zamestnávateľ = 5
     <ComponentModel.Description("Nezaradený")> <ObneDor.Fw.Data.DescriptionEN("Omited")> Nezaradený = 100
+    ' g012d: the third kind of 012 ImportIneXml_LorvezoPok's Fyz_Osoba code (30)
+    LOSP = 6
 End Enum
 
 Public Enum EnumTestovanieSpecifikaciaDodavatela

@@ -458,7 +458,7 @@ Partial Public Class ImportIneXml_LorvezoDen
             aKarta = New tKartaSkladova(aUowKatalog)
 
             aKarta.Katalog = EcoSun
-            aKarta.Typ = eTypKarty.bezSeriovejEvidencie
+            aKarta.Typ = eTypKarty.Tovar
             aKarta.Sklad =
                 aUowKatalog.GetObjectByOid(Of tSklad)(contiSklad)
 
@@ -509,7 +509,7 @@ Partial Public Class ImportIneXml_LorvezoDen
             aKarta = New tKartaSkladova(aUowKatalog)
 
             aKarta.Katalog = EcoSun
-            aKarta.Typ = eTypKarty.bezSeriovejEvidencie
+            aKarta.Typ = eTypKarty.Tovar
             ' XPO objects cannot cross sessions, so the warehouse is re-fetched into this unit of
             ' work.
             aKarta.Sklad = aUowKatalog.GetObjectByOid(Of tSklad)(contiSklad)

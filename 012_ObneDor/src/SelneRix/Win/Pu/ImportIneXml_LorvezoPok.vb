@@ -328,9 +328,9 @@ ByRef pTextNavrat As String) As Boolean
                                 If lSaldoPol Is Nothing Then
 
                                     lSaldoPol = New tSaldoPol(luow)
-                                    lSaldoPol.Typ = eSaldoPolTyp.Platba
+                                    lSaldoPol.Typ = eSaldoPolTyp.Úhrada
                                     Dim PokladnicnaKniha As tPokladnicnyDoklad = Nothing
-                                    lSaldoPol.FormaUhrady = eFormaUhrady.Pokladna
+                                    lSaldoPol.FormaUhrady = eFormaUhrady.HOT
                                     lSaldoPol.Poznamka = lPokladnaHlavicka.Poznamka.Substring(14, 8)
                                     ' The paid amount is always the header's Prijem total, taken
                                     ' after Prepocet.
@@ -355,9 +355,9 @@ ByRef pTextNavrat As String) As Boolean
                                     If lSaldoPol2 Is Nothing Then
 
                                         lSaldoPol2 = New tSaldoPol(luow)
-                                        lSaldoPol2.Typ = eSaldoPolTyp.Platba
+                                        lSaldoPol2.Typ = eSaldoPolTyp.Úhrada
                                         Dim PokladnicnaKniha As tPokladnicnyDoklad = Nothing
-                                        lSaldoPol2.FormaUhrady = eFormaUhrady.Pokladna
+                                        lSaldoPol2.FormaUhrady = eFormaUhrady.HOT
                                         lSaldoPol2.Poznamka = lPokladnaHlavicka.Poznamka.Substring(14, 8)
                                         lSaldoPol2.Uhrada = lPokladnaHlavicka.Prijem
                                         lSaldoPol2.Datum = lDokladODP.Datum
@@ -468,22 +468,22 @@ ByRef pTextNavrat As String) As Boolean
                     ' ICDPH is built as "SK" followed by the DIC as it was read.
                     lOrganizacieBase.ICDPH = "SK" & lOrganizacieBase.DIC
                 End If
-                lOrganizacieBase.TypPartnera = EnumTypPartnera.Zakaznik
+                lOrganizacieBase.TypPartnera = EnumTypPartnera.Odberatel
                 lOrganizacieBase.Poznamka = "Lorvezo import"
 
                 ' Fyz_Osoba maps "10" to PS, "20" to FO and "30" to LOSP. Any other value, or a
                 ' missing element, gives Undefined.
                 If listDataPackDoklad0("Fyz_Osoba") IsNot Nothing Then
                     If listDataPackDoklad0("Fyz_Osoba").InnerText = "10" Then
-                        lOrganizacieBase.PravnySubjekt = EnumPravnySubjekt.PS
+                        lOrganizacieBase.PravnySubjekt = EnumPravnySubjekt.Právnický
                     ElseIf listDataPackDoklad0("Fyz_Osoba").InnerText = "20" Then
-                        lOrganizacieBase.PravnySubjekt = EnumPravnySubjekt.FO
+                        lOrganizacieBase.PravnySubjekt = EnumPravnySubjekt.Fyzický
                     ElseIf listDataPackDoklad0("Fyz_Osoba").InnerText = "30" Then
                         lOrganizacieBase.PravnySubjekt = EnumPravnySubjekt.LOSP
-                    Else : lOrganizacieBase.PravnySubjekt = EnumPravnySubjekt.Undefined
+                    Else : lOrganizacieBase.PravnySubjekt = EnumPravnySubjekt.Nezaradený
                     End If
                 Else
-                    lOrganizacieBase.PravnySubjekt = EnumPravnySubjekt.Undefined
+                    lOrganizacieBase.PravnySubjekt = EnumPravnySubjekt.Nezaradený
                 End If
 
                 lAdresyItem = New tAdresa(luow)
@@ -1167,7 +1167,7 @@ ByRef pTextNavrat As String) As Boolean
 
             karta.Katalog = katalog
 
-            karta.Typ = eTypKarty.Standard
+            karta.Typ = eTypKarty.Tovar
             karta.Sklad = lUowNewKarta.GetObjectByOid(Of tSklad)(contiSklad)
             katalog.Poznamka = "Lorvezo Karta"
 
@@ -1201,7 +1201,7 @@ ByRef pTextNavrat As String) As Boolean
             End If
             karta = New tKartaSkladova(lUowNewKarta)
             karta.Katalog = katalog
-            karta.Typ = eTypKarty.Standard
+            karta.Typ = eTypKarty.Tovar
             karta.Sklad = lUowNewKarta.GetObjectByOid(Of tSklad)(contiSklad)
             lUowNewKarta.CommitChanges()
             objOid = karta.Oid
