@@ -461,6 +461,8 @@ Public Enum eTypNorritec
     ZavazokPretok = -7
     <System.ComponentModel.Description("Predpis")>
     Predpis = 5
+    ' g012d: 012 TlacakPuSaldo's balance types (allowances)
+    OpravnaPolozka = 8
 End Enum
 
 Public Enum eTypUctZavJednotka

@@ -59,4 +59,11 @@ Public Enum eSaldoAgenda
     Havarijne_poistenie = 14
     <Description("eSrObma")>
     eSrObma = 15
+    ' g012d: 012 TlacakPuSaldo's agendas (Minus = the other side, as FaktúryPrijaté is of FaktúryVystavené)
+    Pokladna = 16
+    PokladnaMinus = -16
+    Banka = 17
+    BankaMinus = -17
+    MajetokNeskladoveho = 18
+    MajetokNeskladovehoMinus = -18
 End Enum

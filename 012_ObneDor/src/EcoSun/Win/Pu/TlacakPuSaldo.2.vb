@@ -26,7 +26,7 @@ Partial Public Class TlacakPuSaldo
         AplikaciaData = oAplikaciaWin.AplikaciaData
 
         InitializeComponent()
-        Me.TypTlacenia = eTypTlaceniaTlacak.Saldo
+        Me.TypTlacenia = eTypTlaceniaTlacak.Report
         ' Export files from this panel go to the default Excel export directory.
         tempDirectory = AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.Excel, EnumDefDir.Export)
 

@@ -121,7 +121,7 @@ Partial Public Class TlacakPuSaldo
 
             ' OdkialTlacim must be set before SpustiTlac so the print runs with TlaceNad1 when
             ' started from this form's own panel.
-            If JeToMojPanel() Then OdkialTlacim = eGroupNastavenieTlace.TlaceNad1
+            If JeToMojPanel() Then OdkialTlacim = eGroupNastavenieTlace.PodlaGridu
             Return SpustiTlac(odkial)
 
         Else
@@ -131,7 +131,7 @@ Partial Public Class TlacakPuSaldo
 
     Public Overrides Sub ChcemPridatVlastne()
         ' Own report variants are offered only for the individual tree state.
-        If oTlacakTree.TypStav <> eTypStav.tstIndividual Then Exit Sub
+        If oTlacakTree.TypStav <> eTypStav.MaVlastne Then Exit Sub
 
         Select Case oTlacakTree.ParentIndex
             Case 301, 701, 705
@@ -211,7 +211,7 @@ Partial Public Class TlacakPuSaldo
                 ' nastavenie vybraných partnerov
                 If lstDefaltPartneri.Count > 0 AndAlso BCheckedComboBoxEditPartner.Properties.Items.Count > 0 Then
                     For Each ChckItem As Controls.CheckedListBoxItem In _
-                        BCheckedComboBoxEditPartner.Properties.Items.Where(
+                        BCheckedComboBoxEditPartner.Properties.Items.Cast(Of Controls.CheckedListBoxItem)().Where(
                             Function(item) lstDefaltPartneri.Contains(DirectCast(item.Value, tOrganizacia).Oid))
                         ChckItem.CheckState = System.Windows.Forms.CheckState.Checked
                     Next
@@ -299,9 +299,9 @@ Partial Public Class TlacakPuSaldo
     ''' </summary>
     Private Shared Function GetListEnumTypNorritec() As Dictionary(Of Integer, eTypNorritec)
         Return New Dictionary(Of Integer, eTypNorritec) From {
-            {CInt(eTypNorritec.Pohladavka), eTypNorritec.Pohladavka},
-            {CInt(eTypNorritec.Zaloha), eTypNorritec.Zaloha},
-            {CInt(eTypNorritec.Zavazok), eTypNorritec.Zavazok},
+            {CInt(eTypNorritec.Pohľadávky), eTypNorritec.Pohľadávky},
+            {CInt(eTypNorritec.Zalohy), eTypNorritec.Zalohy},
+            {CInt(eTypNorritec.Záväzky), eTypNorritec.Záväzky},
             {CInt(eTypNorritec.OpravnaPolozka), eTypNorritec.OpravnaPolozka}
         }
 
@@ -312,11 +312,11 @@ Partial Public Class TlacakPuSaldo
         Return New Dictionary(Of Integer, eSaldoAgenda) From {
             {CInt(eSaldoAgenda.Pokladna), eSaldoAgenda.Pokladna},
             {CInt(eSaldoAgenda.Banka), eSaldoAgenda.Banka},
-            {CInt(eSaldoAgenda.Faktura), eSaldoAgenda.Faktura},
+            {CInt(eSaldoAgenda.FaktúryVystavené), eSaldoAgenda.FaktúryVystavené},
             {CInt(eSaldoAgenda.MajetokNeskladoveho), eSaldoAgenda.MajetokNeskladoveho},
             {CInt(eSaldoAgenda.PokladnaMinus), eSaldoAgenda.PokladnaMinus},
             {CInt(eSaldoAgenda.BankaMinus), eSaldoAgenda.BankaMinus},
-            {CInt(eSaldoAgenda.FakturaMinus), eSaldoAgenda.FakturaMinus},
+            {CInt(eSaldoAgenda.FaktúryPrijaté), eSaldoAgenda.FaktúryPrijaté},
             {CInt(eSaldoAgenda.MajetokNeskladovehoMinus), eSaldoAgenda.MajetokNeskladovehoMinus}
         }
 

@@ -129,7 +129,7 @@ Partial Class TlacakPuSaldo
             Case 709
 
                 BCheckedComboBoxEditTypNorritec.Properties.Items.Add(Retazce.GetEnumDescription(eSaldoAgenda.Pohladavka))
-                BCheckedComboBoxEditTypNorritec.Properties.Items.Add(Retazce.GetEnumDescription(eSaldoAgenda.Zavazok))
+                BCheckedComboBoxEditTypNorritec.Properties.Items.Add(Retazce.GetEnumDescription(eSaldoAgenda.Zavazky))
                 BCheckedComboBoxEditTypNorritec.CheckAll()
                 aktualizujTyp = True
         End Select

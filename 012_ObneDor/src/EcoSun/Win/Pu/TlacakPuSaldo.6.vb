@@ -153,7 +153,7 @@ Partial Public Class TlacakPuSaldo
     Private Sub NastavPopis(vybraneUctyOids As IReadOnlyCollection(Of Object))
         ' First throws if an oid is not among the combo items. Names come out in the order of the
         ' checked values, not the order of the items.
-        Dim dajNazovUctu = Function(oid As Object) BCheckedComboBoxEditUcet.Properties.Items.Where(Function(x) x.Value = oid).First.Description
+        Dim dajNazovUctu = Function(oid As Object) BCheckedComboBoxEditUcet.Properties.Items.Cast(Of DevExpress.XtraEditors.Controls.CheckedListBoxItem)().Where(Function(x) x.Value = oid).First.Description
         Dim uctyNazvy As List(Of String) = vybraneUctyOids.Select(dajNazovUctu).ToList
         oMemoryParametreRpt.otPrametreRPT.Popis = $"Účet: {String.Join(", ", uctyNazvy)}"
     End Sub

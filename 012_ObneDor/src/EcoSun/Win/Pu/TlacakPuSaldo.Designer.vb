@@ -454,7 +454,7 @@ Namespace EcoSun.Win.Pu
             Me.DateEditOdDatumu.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
             Me.DateEditOdDatumu.Properties.CalendarTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
             Me.DateEditOdDatumu.Properties.CalendarView = DevExpress.XtraEditors.Repository.CalendarView.Vista
-            Me.DateEditOdDatumu.Properties.MinDate = New Date(1753, 1, 1, 0, 0, 0, 0)
+            Me.DateEditOdDatumu.Properties.MinValue = New Date(1753, 1, 1, 0, 0, 0, 0)
             Me.DateEditOdDatumu.Properties.VistaDisplayMode = DevExpress.Utils.DefaultBoolean.[False]
             Me.DateEditOdDatumu.Size = New System.Drawing.Size(50, 20)
             Me.DateEditOdDatumu.StyleController = Me.BLayoutControl1
