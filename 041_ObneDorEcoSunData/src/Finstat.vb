@@ -3,11 +3,12 @@ Imports FinstatApi
 ''' Written from its callers (FinstatKontrolaBase; 014 uPanelGridOrganizacia, FinstatForm, ImportExcelVTZ): access to
 ''' the FinStat company register. MozemInit checks the licence (the Finstat flag of the licence) and keeps the
 ''' answer in PristupPovoleny and PristupPovolenySprava; Init prepares the access; GetCompanyDetails gives the
-''' company record of an IČO (Item1) and a message (Item2). The register service cannot be reached from this
-''' program's environment, so a lookup gives no record and says so.
+''' company record of an IČO (Item1) and a message (Item2), asked through the FinstatApi client at the register's
+''' address (ApiUrl) with the licence's own API keys (FinstatApiKluc, FinstatPrivatnyKluc).
 ''' </summary>
 Public Class Finstat
 
+    Private Const ApiUrl As String = "https://www.finstat.sk/api"
     Private ReadOnly ADE As AplikaciaDataEcosun
     Private _Inicializovane As Boolean
 
@@ -42,7 +43,13 @@ Public Class Finstat
     Public Function GetCompanyDetails(ByVal ICO As String) As (DetailResult, String)
         If Not _Inicializovane Then Return (Nothing, "Prístup na Finstat nie je inicializovaný.")
         If ICO.IsEmpty Then Return (Nothing, "Nie je zadané IČO.")
-        Return (Nothing, $"Služba Finstat nie je dostupná, údaje k IČO {ICO} nie je možné načítať.")
+        Try
+            Dim klient As New ApiClient(ApiUrl, ADE.Licencie.FinstatApiKluc, ADE.Licencie.FinstatPrivatnyKluc, "EcoSun", "EcoSun", 15000)
+            Return (klient.RequestDetail(ICO.Trim()), String.Empty)
+        Catch ex As Exception
+            GlobalDataError.WriteErrorLog(ex, ADE)
+            Return (Nothing, $"Údaje k IČO {ICO} sa nepodarilo načítať z Finstatu: {ex.Message}")
+        End Try
     End Function
 
     ''' <summary>
@@ -82,8 +89,8 @@ Public Class Finstat
         If Organizacia Is Nothing OrElse company Is Nothing Then Return
         Organizacia.ICDPH = company.IcDPH
         If company.Dic.IsNotEmpty Then Organizacia.DIC = company.Dic
-        Organizacia.DatumVzniku = If(company.Created, Nothing)
-        Organizacia.DatumZrusenia = If(company.Cancelled, Nothing)
+        Organizacia.DatumVzniku = company.Created.GetValueOrDefault()
+        Organizacia.DatumZrusenia = company.Cancelled.GetValueOrDefault()
         If Organizacia.DatumZrusenia <> Nothing Then Organizacia.Neplatny = True
     End Sub
 

@@ -533,8 +533,8 @@ Public Class SlovenskoDigital
     ''' termination but never reset here.
     ''' </summary>
     Public Sub NaplnOrganizaciuDalsimi(Organizacia As tOrganizacia, company As CorporateBody)
-        Organizacia.DatumVzniku = If(company.Established_On, Nothing)
-        Organizacia.DatumZrusenia = If(company.Terminated_On, Nothing)
+        Organizacia.DatumVzniku = company.Established_On.GetValueOrDefault()
+        Organizacia.DatumZrusenia = company.Terminated_On.GetValueOrDefault()
         If Organizacia.DatumZrusenia <> Nothing Then Organizacia.Neplatny = True
         Dim skCode = company.Main_Economic_Activity?.Code
         Dim tymto As String = ""

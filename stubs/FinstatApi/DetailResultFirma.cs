@@ -1,6 +1,6 @@
 // Stand-in for more of the FinStat API client library (namespace FinstatApi): the company record's address, dates,
 // results and warnings that 014 FinstatForm shows, and ApiAutocomplete.Company, one hit of a lookup by name
-// (014 EditOrganizaciaN). The service cannot be reached here; see DetailResult.cs.
+// (014 EditOrganizaciaN). See DetailResult.cs.
 using System;
 
 namespace FinstatApi

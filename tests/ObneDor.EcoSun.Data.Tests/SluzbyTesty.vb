@@ -1,0 +1,143 @@
+Imports ObneDor.EcoSun.Data.ReadKLFromFrankfurter
+
+''' <summary>
+''' 041's outside services called as their callers call them, each against its stand-in server on this machine.
+''' </summary>
+Public Class SluzbyTesty
+
+    ''' <summary>
+    ''' 014 frmMDIEcoSunMain starts the rate download in the background (NacitajKurzListokNaPozadi: NacitavanieKLAutomatom,
+    ''' ReadKLFromECB.NacitajKLPostarte): with an empty table the last 90 days' file is read into tKurzovyListok, a day
+    ''' without rates is filled from the day before it (NebolKurz), and every day gets EUR at 1.
+    ''' </summary>
+    <Fact>
+    Public Sub KurzovyListokZEcbNaPozadi()
+        Using p As New SluzbyProstredie()
+            Dim d1 = Today.AddDays(-1), d2 = Today.AddDays(-2), d4 = Today.AddDays(-4)
+            p.Ecb.Publish(d1, "USD", 1.0823D) : p.Ecb.Publish(d1, "CZK", 25.12D)
+            p.Ecb.Publish(d2, "USD", 1.0791D) : p.Ecb.Publish(d2, "CZK", 25.08D)
+            p.Ecb.Publish(d4, "USD", 1.0702D) : p.Ecb.Publish(d4, "CZK", 25.3D)
+            p.Ecb.Publish(Today.AddDays(-200), "USD", 1.2D)
+
+            p.App.SpolocneAppDataEcoSun.NacitajKurzListokNaPozadi()
+
+            Dim kurz = Function(d As Date, mena As String)
+                           Using uow As New UnitOfWorkEcoSun(p.App)
+                               Return uow.FindObject(Of tKurzovyListok)(CriteriaOperator.Parse("Datum = ? And Mena.KodMeny = ?", d, mena))
+                           End Using
+                       End Function
+            Dim koniec = Now.AddSeconds(30)
+            While kurz(d4, "CZK") Is Nothing AndAlso Now < koniec
+                Threading.Thread.Sleep(200)
+            End While
+
+            Assert.EndsWith("/stats/eurofxref/eurofxref-hist-90d.xml", Assert.Single(p.Ecb.Requests).Path)
+            Assert.Equal(1.0823D, kurz(d1, "USD").Stred)
+            Assert.Equal(25.08D, kurz(d2, "CZK").Stred)
+            Assert.Equal(1D, kurz(d1, "EUR").Stred)
+            Dim doplneny = kurz(d4.AddDays(1), "USD")
+            Assert.Equal(1.0702D, doplneny.Stred)
+            Assert.True(doplneny.NebolKurz)
+            Assert.False(kurz(d1, "USD").NebolKurz)
+            Assert.Null(kurz(Today.AddDays(-200), "USD"))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' 041 EcoSunXmlExportImport converts a partner's document with the rate between two currencies from the source
+    ''' currency's national bank for the day before the document (NacitajKurzMedziInymiMenami, Frankfurter).
+    ''' </summary>
+    <Fact>
+    Public Sub KurzMedziMenamiZFrankfurter()
+        Using p As New SluzbyProstredie()
+            Dim datumDokladu = New Date(2026, 3, 10)
+            p.Frankfurter.Publish("CNB", New Date(2026, 3, 9), "EUR", 25D)
+            p.Frankfurter.Publish("CNB", New Date(2026, 3, 10), "EUR", 24D)
+            p.Frankfurter.Publish("ECB", New Date(2026, 3, 9), "CZK", 26D)
+
+            Dim req As New clsFrankfurterKurzReq With {.MenaZdroj = "czk", .MenaCiel = "EUR", .DatumKurzu = datumDokladu, .PozriKurzPreDatumMinus1Den = True, .PodlaECB = False, .PodlaNarodnejBankyZdrojovejMeny = True}
+            Dim rsp = p.App.SpolocneAppDataEcoSun.NacitajKurzMedziInymiMenami(req)
+
+            Assert.True(rsp.Ok, rsp.Sprava)
+            Assert.Equal(0.04D, rsp.Kurz)
+            Assert.Equal("/v2/rate/CZK/EUR?date=2026-03-09&providers=CNB", Assert.Single(p.Frankfurter.Requests).Path)
+
+            Dim chyba = p.App.SpolocneAppDataEcoSun.NacitajKurzMedziInymiMenami(New clsFrankfurterKurzReq With {.MenaZdroj = "PLN", .MenaCiel = "EUR", .DatumKurzu = datumDokladu})
+            Assert.False(chyba.Ok)
+            Assert.Equal(-12345D, chyba.Kurz)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A company looked up by its IČO in the register (014 SlovenskoDigitalForm: GetCompanyDetails, then
+    ''' ZapisOvereneUdaje's SkusNaplnitOrganizaciu writes it into the card), then 002 EditVE's VAT payer check of an
+    ''' issued document (FinstatSdKontrola.GetKontrola(ADE).KontrolaICDPH) against the register's IČ DPH.
+    ''' </summary>
+    <Fact>
+    Public Sub FirmaZRegistraAKontrolaIcDph()
+        Using p As New SluzbyProstredie()
+            p.Register.Register("35757442", "Stavby Horal s.r.o.", "SK2020202020", "Hlavná", "12", "04001", "Košice")
+            p.Register.Register("47111222", "Stavby Dolina s.r.o.", Nothing, "Dlhá", "3", "81101", "Bratislava")
+
+            Using uow As New UnitOfWorkEcoSun(p.App)
+                Dim sd As New SlovenskoDigital(p.App)
+                Dim najdena = sd.GetCompanyDetails("35 757 442")
+                Assert.Equal(String.Empty, najdena.Item2)
+                Dim org As New tOrganizacia(uow)
+                Assert.Null(sd.SkusNaplnitOrganizaciu(org, najdena.Item1))
+                Assert.Equal("35757442", org.ICO)
+                Assert.Equal("Stavby Horal s.r.o.", org.Nazov)
+                Assert.Equal("SK2020202020", org.ICDPH)
+                Assert.Equal("Košice", org.FakturacnaAdresa.Mesto)
+                Assert.Equal("V registri sa nenašiel subjekt s týmto IČO.", sd.GetCompanyDetails("12345678").Item2)
+
+                Dim kontrola = FinstatSdKontrola.GetKontrola(p.App)
+                Dim doklad As New tDokladVE(uow) With {.Organizacia = org, .ICDPH = "SK2020202020"}
+                Assert.Equal(eFinstatKontrolaVysledok.OK, kontrola.KontrolaICDPH(doklad))
+                doklad.ICDPH = "SK2020202021"
+                Assert.Equal(eFinstatKontrolaVysledok.ChybaICDPH, kontrola.KontrolaICDPH(doklad))
+                Dim neplatca As New tOrganizacia(uow) With {.ICO = "47111222", .Nazov = "Stavby Dolina s.r.o."}
+                Assert.Equal(eFinstatKontrolaVysledok.ChybaICDPH, kontrola.KontrolaICDPH(New tDokladVE(uow) With {.Organizacia = neplatca, .ICDPH = "SK4711122200"}))
+                Assert.Contains("private_access_token=", p.Register.Requests.Last().Path)
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' 002 EditDoklad's save of a new issued invoice (Drarolin): UnitOfWorkEcoSun.PotvrdVystavenieDokladovFinstat asks the
+    ''' FinStat register (tDoklad.VratUpozornenieFinstatOdberatela, Finstat with the licence's own API keys) about the
+    ''' customer; a debtor's warning goes to the confirmation, and a refusal cancels the save.
+    ''' </summary>
+    <Fact>
+    Public Sub OdberatelOverenyVoFinstate()
+        Using p As New SluzbyProstredie()
+            p.Finstat.AddKey("KLUC-1", "TAJNY-1")
+            p.Finstat.Register("35757442", "Stavby Horal s.r.o.", "SK2020202020", "Hlavná", "12", "04001", "Košice", hasDebt:=True)
+            p.App.SpolocneAppData.Drarolin = True
+            p.App.Licencie.Finstat = True
+            p.App.Licencie.FinstatApiKluc = "KLUC-1"
+            p.App.Licencie.FinstatPrivatnyKluc = "TAJNY-1"
+
+            Using uow As New UnitOfWorkEcoSun(p.App)
+                Dim org As New tOrganizacia(uow) With {.ICO = "35757442", .Nazov = "Stavby Horal s.r.o."}
+                Dim doklad As New tDokladVE(uow) With {.Organizacia = org, .FA = True}
+                Dim spravy As New List(Of String)
+                uow.PotvrdenieFinstat = Function(sprava)
+                                            spravy.Add(sprava)
+                                            Return False
+                                        End Function
+                uow.ZrusPotvrdeniaFinstat()
+                Assert.False(uow.PotvrdVystavenieDokladovFinstat(Nothing, False))
+                Assert.Equal("Odberateľ: Stavby Horal s.r.o., IČO: 35757442" & vbCrLf & vbCrLf & "Finstat pri tomto odberateľovi eviduje aktuálny dlh alebo pohľadávku.", Assert.Single(spravy))
+                Assert.Contains("ico=35757442", Assert.Single(p.Finstat.Requests).BodyText)
+
+                p.App.Licencie.FinstatPrivatnyKluc = "INY"
+                uow.ZrusPotvrdeniaFinstat()
+                org.ICO = "35757443"
+                Dim odpoved = New Finstat(p.App)
+                Assert.True(odpoved.Init())
+                Assert.Contains("Invalid verification hash", odpoved.GetCompanyDetails("35757443").Item2)
+            End Using
+        End Using
+    End Sub
+End Class
