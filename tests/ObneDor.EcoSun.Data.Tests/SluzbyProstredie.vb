@@ -3,7 +3,7 @@ Imports WebServers.StandIn
 
 ''' <summary>
 ''' T041bProstredie's data environment with 041's outside services on this machine: the ECB rate files, the Frankfurter
-''' rate API, the Slovensko.Digital and FinStat registers (stand-ins in stubs/WebServers/S13g041svc). Their addresses are written
+''' rate API, the Slovensko.Digital and FinStat registers, the SAPI-SK e-invoicing access point (stand-ins in stubs/WebServers/S13g041svc). Their addresses are written
 ''' in the code, so the process's web proxy setting points at a loopback proxy answering for their hosts.
 ''' </summary>
 Public Class SluzbyProstredie
@@ -14,16 +14,17 @@ Public Class SluzbyProstredie
     Public ReadOnly Frankfurter As New FrankfurterServer()
     Public ReadOnly Register As New SlovenskoDigitalServer()
     Public ReadOnly Finstat As New FinstatServer()
+    Public ReadOnly Sapi As New SapiServer()
     Private ReadOnly Proxy As LoopbackProxy
     Private ReadOnly povodnyProxy As IWebProxy = WebRequest.DefaultWebProxy
 
     Public Sub New()
-        Proxy = New LoopbackProxy(Ecb, Frankfurter, Register, Finstat, Zaklad.Ras)
+        Proxy = New LoopbackProxy(Ecb, Frankfurter, Register, Finstat, Sapi, Zaklad.Ras)
         Environment.SetEnvironmentVariable("https_proxy", Proxy.Address.ToString())
         WebRequest.DefaultWebProxy = New WebProxy(Proxy.Address)
         ' The own organisation (the parameters' VlastnaOrganizacia), which a new document reads.
         Using uow As New UnitOfWorkEcoSun(App)
-            Dim firma As New tOrganizacia(uow) With {.Nazov = "Vlastná firma s.r.o.", .ICO = "31333532", .ICDPH = "SK2020000001"}
+            Dim firma As New tOrganizacia(uow) With {.Nazov = "Vlastná firma s.r.o.", .ICO = "31333532", .DIC = "2020000001", .ICDPH = "SK2020000001"}
             uow.CommitChanges()
             App.Nastavenia.Global.VlastnaOrganizacia = App.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
         End Using

@@ -140,4 +140,83 @@ Public Class SluzbyTesty
             End Using
         End Using
     End Sub
+
+    ''' <summary>
+    ''' 002 EfakturyOdoslanieWin.Generovat for an issued invoice: Peppol BIS 3 conversion (KonvertujDoklad after the
+    ''' editor's Sumcen), the XML file, the validation, then OdosielanieFaktury through the access point client
+    ''' (EfakturyBaseWin.InicializujApiClient with the demo address and the demo client of the parameters: token,
+    ''' PosliXMLFakturu, EfakturaOdoslaniePravidla.Vyhodnot) and EfakturyStavOdoslaniaWin's state read
+    ''' (GetStavOdoslanehoDokumentuAsync). A second invoice, whose customer has no street, is refused by the validation.
+    ''' The structure layer (UBL XSD and Schematron) is switched off: its embedded resources are not in the source.
+    ''' </summary>
+    <Fact>
+    Public Sub EfakturaOdoslanaAStavNacitany()
+        Using p As New SluzbyProstredie()
+            p.Sapi.AddClient("ecosun-demo", "demo-tajomstvo")
+            p.Sapi.AddParticipant("0245:2020202020")
+            p.App.Nastavenia.GlobalOasis.eFakturaDemo = True
+            p.App.Nastavenia.GlobalOasis.eFakturaDemoClientID = "ecosun-demo"
+            p.App.Nastavenia.GlobalOasis.eFakturaDemoClientSecret = "demo-tajomstvo"
+
+            Using uow As New UnitOfWorkEcoSun(p.App)
+                Dim sk As New tStat(uow) With {.Skratka2 = "SK"}
+                Dim ja = uow.GetObjectByKey(Of tOrganizacia)(p.App.Nastavenia.Global.VlastnaOrganizacia.Oid)
+                ja.FakturacnaAdresa = New tAdresa(uow) With {.Ulica = "Hlavná 1", .Mesto = "Košice", .PSC = "04001", .Stat = sk}
+                Dim eur As New tMena(uow) With {.KodMeny = "EUR"}
+                Dim typ As New tDokladTyp(uow) With {.Kod = "FV", .Nazov = "Faktúry vydané", .TypPohybu = New tTypPohybu(uow) With {.Kod = 200, .Nazov = "Výdaj externý"}}
+                Dim sadzba As New tDphSadzba(uow) With {.Percento = 23D, .TypDph = eDphTyp.Základná}
+                Dim plnenie As New tDphPlnenie(uow) With {.Kod = "VT00", .Nazov = "Dodanie v tuzemsku", .PV = eDphPV.Daň_na_výstupe}
+                Dim hodina As New tMJ(uow) With {.Kod = "hod", .Nazov = "hodina"}
+                uow.CommitChanges()
+                p.App.Nastavenia.Global.DomacaMena = p.App.Nastavenia.Global.Session.GetObjectByKey(Of tMena)(eur.Oid)
+                Dim faktura = Function(cislo As Long, odberatel As tOrganizacia)
+                                  Dim fa As New tDokladVE(uow) With {.Typ = typ, .FA = True, .DatumV = Today, .DatumDanPln = Today, .Organizacia = odberatel,
+                                      .FakturacnaAdresa = odberatel.FakturacnaAdresa, .ICDPH = odberatel.ICDPH, .VS = cislo.ToString()}
+                                  fa.CisloFa = cislo
+                                  fa.VlastnyBU = New tBankovyUcet(uow) With {.IBAN = "SK3112000000198742637541", .Swift = "TATRSKBX"}
+                                  fa.Polozky.Add(New tPolFS(uow) With {.Nazov = "Murárske práce", .Vydaj = 2D, .CenaBezDph = 100D, .DphSadzba = sadzba, .DphPlnenie = plnenie, .MJ = hodina})
+                                  fa.Sumcen(True)
+                                  Return fa
+                              End Function
+                Dim odb As New tOrganizacia(uow) With {.Nazov = "Stavby Horal s.r.o.", .ICO = "35757442", .DIC = "2020202020", .ICDPH = "SK2020202020",
+                    .FakturacnaAdresa = New tAdresa(uow) With {.Ulica = "Dlhá 3", .Mesto = "Bratislava", .PSC = "81101", .Stat = sk}}
+                Dim bezUlice As New tOrganizacia(uow) With {.Nazov = "Dolina s.r.o.", .ICO = "47111222", .DIC = "2023456789",
+                    .FakturacnaAdresa = New tAdresa(uow) With {.Mesto = "Nitra", .PSC = "94901", .Stat = sk}}
+                Dim dobra = faktura(2026000017, odb)
+                Dim zla = faktura(2026000018, bezUlice)
+
+                Dim pp As New Peppol(New Peppol.PeppolParams With {.ADE = p.App, .ValidatePeppolStructure = False}, New Peppol.PeppolParamsExportVolitelnePolia())
+                Dim zlaFa = pp.KonvertujDoklad(zla)
+                Dim zamietnuta = pp.Validacia(zlaFa, zla)
+                Assert.False(zamietnuta.PlatnyDokument)
+                Assert.Contains("Údaj Adresa kupujúceho riadok 1 (BT50) musí byť vyplnený", zamietnuta.ChybaValidacia)
+
+                Dim peppolFa = pp.KonvertujDoklad(dobra)
+                Dim xmlPath = Path.Combine(p.Zaklad.Adresar, dobra.CisloFa.ToString() & ".xml")
+                pp.Serializuj(peppolFa, xmlPath)
+                Dim validacia = pp.Validacia(peppolFa, dobra)
+                Assert.True(validacia.PlatnyDokument, validacia.ChybaValidacia)
+
+                Dim nast = p.App.Nastavenia.GlobalOasis
+                Dim api As New SAPILHosting(New LHostingEndpointsConfig("https://test-sapisk.datahosting.sk/sapi/"), New Credential(nast.eFakturaDemoClientID, nast.eFakturaDemoClientSecret), p.App)
+                Dim posielajuca = peppolFa.P030_BG04_AccountingSupplierParty.Party.EndpointID.P040_BT34_EndpointID
+                Dim schema = peppolFa.P030_BG04_AccountingSupplierParty.Party.EndpointID.P041_BT34_schemeID
+                Dim prijimajuca = peppolFa.P054_BG07_AccountingCustomerParty.Party.EndpointID.P063_BT49_schemeID & ":" & peppolFa.P054_BG07_AccountingCustomerParty.Party.EndpointID.P062_BT49_EndpointID
+                Dim token = Task.Run(Function() api.NacitanieValidAccessTokenAsync(posielajuca)).GetAwaiter.GetResult
+                Assert.True(token.IsSuccess, token.ErrorMessage)
+                Dim odoslanie = Task.Run(Function() api.PosliXMLFakturu(token.Value, xmlPath, schema & ":" & posielajuca, prijimajuca, peppolFa.P001_BT1_ID, Guid.NewGuid.ToString("D"), Now, False)).GetAwaiter.GetResult
+                Assert.Equal(eEfakturaVysledokPokusu.PrijatyPostarom, EfakturaOdoslaniePravidla.Vyhodnot(odoslanie))
+                Dim odoslany = p.Sapi.Documents(odoslanie.Value.ProviderDocumentId)
+                Assert.Equal(File.ReadAllText(xmlPath), CStr(odoslany("payload")))
+
+                Dim provider = EfakturaStavSpracovania.ParticipantPreSapi(schema & ":" & posielajuca)
+                Dim access = Task.Run(Function() api.NacitanieValidAccessTokenAsync(provider)).GetAwaiter.GetResult
+                Dim stav = Task.Run(Function() api.GetStavOdoslanehoDokumentuAsync(access.Value, provider, odoslanie.Value.ProviderDocumentId)).GetAwaiter.GetResult
+                Assert.True(stav.IsSuccess, stav.ErrorMessage)
+                Assert.Equal("2026000017", stav.Value.DocumentId)
+                Assert.Equal("0245:2020202020", stav.Value.ReceiverParticipantId)
+                Assert.Equal("Odovzdaná prístupovému bodu (AP)", EfakturaStavSpracovania.NazovStavu(stav.Value.Status))
+            End Using
+        End Using
+    End Sub
 End Class

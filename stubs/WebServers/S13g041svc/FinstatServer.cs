@@ -42,7 +42,7 @@ namespace WebServers.StandIn
         }
 
         private static HttpResponse Text(int status, string text) =>
-            new HttpResponse { Status = status, ContentType = "text/plain; charset=utf-8", Body = Encoding.UTF8.GetBytes(text) };
+            new HttpResponse { Status = status, ContentType = "text/plain", Body = Encoding.UTF8.GetBytes(text) };
 
         public HttpResponse Handle(HttpRequest r)
         {
@@ -61,7 +61,7 @@ namespace WebServers.StandIn
                 if (!string.Equals(hash, expected, StringComparison.OrdinalIgnoreCase)) return Text(403, "Invalid verification hash");
                 if (ico == null || !_companies.TryGetValue(ico, out var company)) return Text(404, "Company with ICO " + ico + " not found");
                 var doc = new XDocument(new XDeclaration("1.0", "utf-8", null), new XElement(company));
-                return new HttpResponse { Status = 200, ContentType = "application/xml; charset=utf-8", Body = Encoding.UTF8.GetBytes(doc.Declaration + "\n" + doc.Root) };
+                return new HttpResponse { Status = 200, ContentType = "application/xml", Body = Encoding.UTF8.GetBytes(doc.Declaration + "\n" + doc.Root) };
             }
         }
     }
