@@ -1,6 +1,7 @@
 // Stand-in for an SMTP submission server with implicit TLS and XOAUTH2 login (Gmail's smtp.gmail.com:465),
 // which can't be reached here. It runs on 127.0.0.1, checks the OAuth token with the given check, and keeps
-// each message it accepted (envelope and raw MIME text).
+// each message it accepted (envelope and raw MIME text). Made with a login check instead, it stands in for a company's
+// plain SMTP submission server (no TLS, AUTH LOGIN or PLAIN with user and password), which 041 MailyEcoSun sends through.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -25,6 +26,7 @@ namespace WebServers.StandIn
         private readonly TcpListener _listener = new TcpListener(IPAddress.Loopback, 0);
         private readonly StandInCertificate _cert;
         private readonly Func<string, string, bool> _tokenValid;
+        private readonly Func<string, string, bool> _loginValid;
         private volatile bool _stopped;
         public readonly List<SmtpMessage> Messages = new List<SmtpMessage>();
 
@@ -46,6 +48,9 @@ namespace WebServers.StandIn
             });
         }
 
+        /// <param name="loginValid">(user, password) -> accepted; the server speaks plain SMTP with AUTH LOGIN/PLAIN.</param>
+        public SmtpServer(Func<string, string, bool> loginValid) : this("localhost", null) { _loginValid = loginValid; }
+
         public int Port => ((IPEndPoint)_listener.LocalEndpoint).Port;
 
         private void Serve(TcpClient client)
@@ -54,8 +59,13 @@ namespace WebServers.StandIn
             {
                 try
                 {
-                    var ssl = new SslStream(client.GetStream(), false);
-                    ssl.AuthenticateAsServer(_cert.Certificate, false, System.Security.Authentication.SslProtocols.Tls12, false);
+                    Stream ssl = client.GetStream();
+                    if (_loginValid == null)
+                    {
+                        var tls = new SslStream(ssl, false);
+                        tls.AuthenticateAsServer(_cert.Certificate, false, System.Security.Authentication.SslProtocols.Tls12, false);
+                        ssl = tls;
+                    }
                     var reader = new StreamReader(ssl, new UTF8Encoding(false));
                     void Say(string line) { var b = Encoding.UTF8.GetBytes(line + "\r\n"); ssl.Write(b, 0, b.Length); ssl.Flush(); }
                     Say("220 smtp.standin ESMTP ready");
@@ -67,11 +77,31 @@ namespace WebServers.StandIn
                         string cmd = line.Split(' ')[0].ToUpperInvariant();
                         switch (cmd)
                         {
-                            case "EHLO": Say("250-smtp.standin"); Say("250-AUTH XOAUTH2"); Say("250 8BITMIME"); break;
+                            case "EHLO": Say("250-smtp.standin"); Say(_loginValid == null ? "250-AUTH XOAUTH2" : "250-AUTH LOGIN PLAIN"); Say("250 8BITMIME"); break;
                             case "HELO": Say("250 smtp.standin"); break;
                             case "AUTH":
                                 var parts = line.Split(' ');
                                 string initial = parts.Length > 2 ? parts[2] : null;
+                                if (_loginValid != null)
+                                {
+                                    string B64(string t) { try { return Encoding.UTF8.GetString(Convert.FromBase64String(t ?? "")); } catch (FormatException) { return ""; } }
+                                    string lu = null, lp = null, mech = parts.Length > 1 ? parts[1].ToUpperInvariant() : "";
+                                    if (mech == "LOGIN")
+                                    {
+                                        if (initial == null) { Say("334 VXNlcm5hbWU6"); initial = reader.ReadLine(); }
+                                        lu = B64(initial); Say("334 UGFzc3dvcmQ6"); lp = B64(reader.ReadLine());
+                                    }
+                                    else if (mech == "PLAIN")
+                                    {
+                                        if (initial == null) { Say("334 "); initial = reader.ReadLine(); }
+                                        var f = B64(initial).Split('\0');
+                                        if (f.Length == 3) { lu = f[1]; lp = f[2]; }
+                                    }
+                                    else { Say("504 5.7.4 Unrecognized authentication type"); break; }
+                                    if (lu != null && _loginValid(lu, lp)) { user = lu; Say("235 2.7.0 Accepted"); }
+                                    else Say("535 5.7.8 Username and Password not accepted");
+                                    break;
+                                }
                                 if (parts.Length < 2 || !parts[1].Equals("XOAUTH2", StringComparison.OrdinalIgnoreCase)) { Say("504 5.7.4 Unrecognized authentication type"); break; }
                                 if (initial == null) { Say("334 "); initial = reader.ReadLine(); }
                                 string u = null, t = null;

@@ -1,3 +1,4 @@
+Imports WebServers.StandIn
 Imports ObneDor.EcoSun.Data.ReadKLFromFrankfurter
 
 ''' <summary>
@@ -216,6 +217,75 @@ Public Class SluzbyTesty
                 Assert.Equal("2026000017", stav.Value.DocumentId)
                 Assert.Equal("0245:2020202020", stav.Value.ReceiverParticipantId)
                 Assert.Equal("Odovzdaná prístupovému bodu (AP)", EfakturaStavSpracovania.NazovStavu(stav.Value.Status))
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' 014 uPanelGridMailingZoznam.SendMailingMailings for an HTML mailing, address by address: the template
+    ''' (MailyMerge.JedenHTML), MailyEcoSun.PosliMailingVratVysledok with the user's mail settings (MailyEcoSun.Start:
+    ''' SMTP server, port, login) to the SMTP stand-in, and the result written on the address (ZapisVysledokMailingu:
+    ''' Odoslané/OK or Chyba with the reason; the sending date).
+    ''' </summary>
+    <Fact>
+    Public Sub MailingOdoslanyAZapisanyPreAdresata()
+        Using p As New SluzbyProstredie(), smtp As New SmtpServer(Function(u, h) u = "mailing@firma.sk" AndAlso h = "heslo-smtp")
+            ' The common mail settings (SpolocneMailNastavenie, on by default).
+            Dim nast = p.App.Nastavenia.Uzivatel
+            nast.MailySmtpServerSys = "127.0.0.1"
+            nast.MailySmtpPortSys = smtp.Port
+            nast.MailySmtpUzivatelSys = "mailing@firma.sk"
+            nast.MailySmtpHesloSys = "heslo-smtp"
+            nast.MailySmtpOdosielatelMenoSys = "Vlastná firma"
+            nast.MailySmtpOdosielatelAdresaSys = "mailing@firma.sk"
+            Assert.True(MailyEcoSun.Start(p.App))
+            Dim sablona = Path.Combine(p.Zaklad.Adresar, "ponuka.html")
+            File.WriteAllText(sablona, "<html><body><p>Zimná ponuka: murárske práce so zľavou 10 %.</p></body></html>")
+
+            Dim adresy As New List(Of Guid)
+            Using uow As New UnitOfWorkEcoSun(p.App)
+                Dim mailing As New tMailing(uow) With {.Popis = "Zimná ponuka", .Predmet = "Zimná ponuka 2026", .TypSablony = eTypSablonyMailingu.HTML, .Sablona = sablona}
+                For Each adresa In {"jana.horvathova@horal.sk", "nie-je-adresa", "peter.novak@dolina.sk"}
+                    Dim zaznam As New tMailZoznam(uow) With {.Stav = EnumStavMailingu.Pripravené, .MailKontakt = New tKomunikacneCislo(uow) With {.Cislo = adresa}}
+                    mailing.ZoznamMailov.Add(zaznam)
+                    adresy.Add(zaznam.Oid)
+                Next
+                uow.CommitChanges()
+            End Using
+
+            For Each id In adresy
+                Using uow As New UnitOfWorkEcoSun(p.App)
+                    Dim adresa = uow.GetObjectByKey(Of tMailZoznam)(id)
+                    Dim kolekcia As New XPCollectionSun(adresa.Session, GetType(tMailZoznam), False)
+                    kolekcia.Add(adresa)
+                    Dim telo = MailyMerge.JedenHTML(adresa.oAplikaciaData, kolekcia, adresa.Mailing.Sablona)
+                    Dim prilohy = adresa.Mailing.Prilohy.Cast(Of tPriloha)().Select(Function(pr) pr.UlozSuborDoTemp).ToArray
+                    Dim vysledok = MailyEcoSun.PosliMailingVratVysledok(True, adresa.MailKontakt.Cislo, String.Empty, String.Empty, adresa.Mailing.Predmet, telo, eMailyFormatTela.Html, Nothing, prilohy)
+                    If vysledok.Uspech Then
+                        adresa.Stav = EnumStavMailingu.Odoslané
+                        adresa.PopisStavu = "OK"
+                    Else
+                        adresa.Stav = EnumStavMailingu.Chyba
+                        adresa.PopisStavu = Strings.Left(vysledok.Sprava, adresa.oAplikaciaData.GetMaxPropertySize(GetType(tMailZoznam), "PopisStavu", False))
+                    End If
+                    adresa.DatumOdoslania = Now
+                    adresa.Save()
+                    uow.CommitChanges()
+                End Using
+            Next
+
+            Assert.Equal({"jana.horvathova@horal.sk", "peter.novak@dolina.sk"}, smtp.Messages.Select(Function(m) m.Recipients.Single()).ToArray())
+            Assert.All(smtp.Messages, Sub(m)
+                                          Assert.Equal("mailing@firma.sk", m.User)
+                                          Assert.Equal("mailing@firma.sk", m.MailFrom)
+                                          Assert.Contains("text/html", m.Data)
+                                      End Sub)
+            Using uow As New UnitOfWorkEcoSun(p.App)
+                Dim stavy = adresy.Select(Function(id) uow.GetObjectByKey(Of tMailZoznam)(id)).ToList()
+                Assert.Equal({EnumStavMailingu.Odoslané, EnumStavMailingu.Chyba, EnumStavMailingu.Odoslané}, stavy.Select(Function(a) a.Stav).ToArray())
+                Assert.Equal("OK", stavy(0).PopisStavu)
+                Assert.Contains("e-mail address", stavy(1).PopisStavu)
+                Assert.All(stavy, Sub(a) Assert.NotEqual(Date.MinValue, a.DatumOdoslania))
             End Using
         End Using
     End Sub
