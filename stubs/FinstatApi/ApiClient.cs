@@ -1,6 +1,6 @@
 // Stand-in for FinstatApi.ApiClient of the FinStat API client library (no registry serves it): a detail request about
 // one IČO, POSTed as a form (ico, apiKey, Hash, StationId, StationName) to <apiUrl>/detail, where Hash is the SHA-256
-// (hex) of "SomeSalt+<apiKey>+<privateKey>++<ico>+ended"; the answer is the DetailResult XML. A refusal (403 bad key,
+// (hex) of "<apiKey>+<privateKey>+<ico>"; the answer is the DetailResult XML. A refusal (403 bad key,
 // 404 unknown IČO, ...) is thrown as FinstatApiException with the service's status and message.
 using System;
 using System.Collections.Generic;
@@ -33,7 +33,7 @@ namespace FinstatApi
         {
             using (var sha = SHA256.Create())
             {
-                var hash = sha.ComputeHash(Encoding.UTF8.GetBytes($"SomeSalt+{apiKey}+{privateKey}++{parameter}+ended"));
+                var hash = sha.ComputeHash(Encoding.UTF8.GetBytes($"{apiKey}+{privateKey}+{parameter}"));
                 var sb = new StringBuilder();
                 foreach (var b in hash) sb.Append(b.ToString("X2"));
                 return sb.ToString();

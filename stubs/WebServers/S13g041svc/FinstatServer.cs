@@ -1,7 +1,7 @@
 // Stand-in for the FinStat company register API (www.finstat.sk/api/detail), which 041 Finstat asks through the FinstatApi
 // client (the address is the service's own, so the tests reach it through LoopbackProxy). It knows the API keys and
 // companies the test gives it; a detail request (form: ico, apiKey, Hash, StationId, StationName) is checked (known key,
-// Hash = SHA-256 hex of "SomeSalt+<apiKey>+<privateKey>++<ico>+ended") and answered with the company's DetailResult XML;
+// Hash = SHA-256 hex of "<apiKey>+<privateKey>+<ico>") and answered with the company's DetailResult XML;
 // a wrong key or hash is 403, an unknown IČO 404.
 using System;
 using System.Collections.Generic;
@@ -57,7 +57,7 @@ namespace WebServers.StandIn
                 if (key == null || !_keys.TryGetValue(key, out var priv)) return Text(403, "Invalid API key");
                 string expected;
                 using (var sha = SHA256.Create())
-                    expected = string.Concat(sha.ComputeHash(Encoding.UTF8.GetBytes($"SomeSalt+{key}+{priv}++{ico}+ended")).Select(b => b.ToString("X2")));
+                    expected = string.Concat(sha.ComputeHash(Encoding.UTF8.GetBytes($"{key}+{priv}+{ico}")).Select(b => b.ToString("X2")));
                 if (!string.Equals(hash, expected, StringComparison.OrdinalIgnoreCase)) return Text(403, "Invalid verification hash");
                 if (ico == null || !_companies.TryGetValue(ico, out var company)) return Text(404, "Company with ICO " + ico + " not found");
                 var doc = new XDocument(new XDeclaration("1.0", "utf-8", null), new XElement(company));
