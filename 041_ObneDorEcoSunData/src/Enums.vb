@@ -368,6 +368,10 @@ Public Enum EnumPracovnyPomerTyp
     <System.ComponentModel.Description("Štátnozamestnanecký pomer")> Štátnozamestnanecký_pomer = 2
     <System.ComponentModel.Description("Zmluva o profesionálnom vykonávaní športu")> Profesionálny_športovec = 3
     <System.ComponentModel.Description("Iný právny vzťah")> Iný_Právny_vzťah = 4
+    <System.ComponentModel.Browsable(False)> TVC1 = 5 ' 003 EditRegistracnyListFO: the four kinds of its "Typ PP" radio group
+    <System.ComponentModel.Browsable(False)> TVC2 = 6
+    <System.ComponentModel.Browsable(False)> TVC3 = 7
+    <System.ComponentModel.Browsable(False)> TPP = 8
 End Enum
 
 Public Enum EnumPracovnyPomerNaDobu

@@ -120,16 +120,16 @@ Public Class EditMzdovePolozky
             End If
         End If
 
-        BindTextEdit(BTextEditCiastka, "Ciastka")
-        BindDateEdit(BDateEditPlatnostOD, "PlatnostOd")
-        BindDateEdit(BDateEditPlatnostDO, "PlatnostDo")
+        BindXpoTextEdit(BTextEditCiastka, "Ciastka")
+        BindXpoDateEdit(BDateEditPlatnostOD, "PlatnostOd")
+        BindXpoDateEdit(BDateEditPlatnostDO, "PlatnostDo")
         Dim Kriterium As DevExpress.Data.Filtering.CriteriaOperator
         ' Offers only items with this visibility whose PlatnostOd is on or before the first day of
         ' the current period.
         Kriterium = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}=? And {1}<=?", _
                                                                                    tDefiniciaMzdovaPolozka.Fields.Viditelnost.PropertyName, _
                                                                                    tDefiniciaMzdovaPolozka.Fields.PlatnostOd.PropertyName), _
-                                                                                   enumViditelnostMzdovychPoloziek.KategoriaPracujuci2, _
+                                                                                   enumViditelnostMzdovychPoloziek.Vstupné_kmeňové, _
                                                                                    New DateTime(Me.AplikaciaData.ROT.AppRok.Rok.ToInteger, Me.AplikaciaData.ROT.Obdobie, 1))
         lMzdovePolozkyCollection = New XPCollectionSun(Me.EditUnitOfWork, GetType(tDefiniciaMzdovaPolozka), _
                                       Kriterium, _

@@ -15,7 +15,7 @@ Partial Public Class EditRegistracnyListFO
                              "CelyNazovPP",
                              New XPCollectionSun(EditUnitOfWork, GetType(tPamPracovnyPomer)),
                              "PracovnyPomer!",
-                             "Cislo", $"{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tPamPracovnyPomer.Zamestnanec.CeleMeno)}")
+                             "Cislo", $"{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tPamKmen.CeleMeno)}")
 
         BEnumGridLookUpEditTypRLFO.SetParams(Me, NameOf(tPamRegistracnyListFO.TypRLFO), GetType(enumTypRLFO), False)
 
@@ -40,7 +40,7 @@ Partial Public Class EditRegistracnyListFO
         MyBase.BindXpoLookup(BLookUpEditZamestnanecTypRLFO,
                              "TypCisloPopis",
                              New XPCollectionSun(EditUnitOfWork, GetType(tcisDruhRLFO), CriteriaOperator.Parse($"{NameOf(tcisDruhRLFO.PlatnostDO)}>=? Or Isnull({NameOf(tcisDruhRLFO.PlatnostDO)})", Now()), New DevExpress.Xpo.SortProperty($"{NameOf(tcisDruhRLFO.Triedenie)}", DevExpress.Xpo.DB.SortingDirection.Ascending)),
-                             $"{NameOf(tcisDruhRLFO.DruhRLFO)}!",
+                             $"{NameOf(tPamRegistracnyListFO.DruhRLFO)}!",
                              NameOf(tcisDruhRLFO.TypZamestnancaSP), NameOf(tcisDruhRLFO.TypZamestnancaSPcislo), NameOf(tcisDruhRLFO.Popis))
 
 
@@ -54,7 +54,7 @@ Partial Public Class EditRegistracnyListFO
                              "LoginMeno",
                              DataSpolFun.XpColPlatniUzivatelia(EditUnitOfWork, Nothing),
                              $"{NameOf(tPamRegistracnyListFO.Personalista)}!",
-                             NameOf(tPamRegistracnyListFO.Personalista.LoginMeno))
+                             NameOf(tUzivatel.LoginMeno))
 
         MyBase.BindXpoTextEdit(BDateEditVznikPoistenia, NameOf(tPamRegistracnyListFO.DatumVznikuPoistenia))
 

@@ -57,7 +57,7 @@ Partial Public Class uPanelMzdPol
             ' Only automatic visibility uses the two test ranges. Otherwise the range groups are
             ' hidden and the Udaj controls are not reloaded, so they keep whatever values they
             ' held before.
-            If lPP.Viditelnost = enumViditelnostMzdovychPoloziek.Automaticky Then
+            If lPP.Viditelnost = enumViditelnostMzdovychPoloziek.Vypočítané Then
                 LayoutControlGroup8.Visibility = LayoutVisibility.Always
                 LayoutControlGroup10.Visibility = LayoutVisibility.Always
                 BCheckEditTestovatUdaj1.Checked = lPP.TestovatUdaj1
