@@ -302,6 +302,7 @@ Public Enum enumViditelnostMzdovychPoloziek
     <Description("Vstupné kmeňové")> Vstupné_kmeňové = 10
     <Description("Iba odchýlky")> Iba_odchýlky = 20
     <Description("Vypočítané")> Vypočítané = 30
+    <Description("Parametrizované"), Browsable(False)> Parametrizovany = 40 ' 003 EditPracovnaFunkcia: the premium deviation of a work function
 End Enum
 
 ''' <summary>

@@ -114,7 +114,7 @@ Public Class EditOdchylkyPodlaCisla
         Dim lCriteria As CriteriaOperator
         ' Only manually entered items valid on day 1 of the period are offered. Obdobie must be 1
         ' to 12, or the DateTime constructor throws.
-        lCriteria = CriteriaOperator.Parse("Viditelnost=? And PlatnostOd<=?", enumViditelnostMzdovychPoloziek.Rucne, New DateTime(CInt(AplikaciaData.ROT.AppRok.Rok), AplikaciaData.ROT.Obdobie, 1))
+        lCriteria = CriteriaOperator.Parse("Viditelnost=? And PlatnostOd<=?", enumViditelnostMzdovychPoloziek.Iba_odchýlky, New DateTime(CInt(AplikaciaData.ROT.AppRok.Rok), AplikaciaData.ROT.Obdobie, 1))
         lOdchylkyCollection = New XPCollectionSun(EditUnitOfWork, GetType(tDefiniciaMzdovaPolozka), lCriteria)
 
         BindSearchLookUpEdit(BSearchLookUpEditXnoOchylka, tDefiniciaMzdovaPolozka.Fields.CelyNazov.PropertyName, lOdchylkyCollection, Nothing, New String() {"Kod", "Nazov"}, 0)

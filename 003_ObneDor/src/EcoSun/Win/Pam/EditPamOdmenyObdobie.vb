@@ -80,7 +80,7 @@ Public Class EditPamOdmenyObdobie
         BindSearchLookUpEdit(BSearchLookUpEditXnoOdchylka, "Nazov",
                              New XPCollectionSun(EditUnitOfWork, GetType(tDefiniciaMzdovaPolozka),
                                                  CriteriaOperator.Parse($"{NameOf(tDefiniciaMzdovaPolozka.Viditelnost)}=?",
-                                                                        enumViditelnostMzdovychPoloziek.OdchylkaMesiaca)), $"{NameOf(tPamObdobiePreOdmeny.Odchylka)}!",
+                                                                        enumViditelnostMzdovychPoloziek.Iba_odchýlky)), $"{NameOf(tPamObdobiePreOdmeny.Odchylka)}!",
                                                                         {NameOf(tDefiniciaMzdovaPolozka.Kod),
                                                                          NameOf(tDefiniciaMzdovaPolozka.Nazov)}, 0)
 

@@ -25,7 +25,7 @@ Public Class GridPamOdchylky
         Dim lUnitOfWorkEcosunPam As New UnitOfWorkEcosunPam(AplikaciaData)
         ' Only definitions valid from no later than day 1 of the current period are listed. The
         ' period number is used as the month, so it must be 1 to 12.
-        Dim lCriteria = CriteriaOperator.Parse($"{NameOf(tDefiniciaMzdovaPolozka.Viditelnost)}=? And {NameOf(tDefiniciaMzdovaPolozka.PlatnostOd)}<=?", enumViditelnostMzdovychPoloziek.Pamatove_odchylky, New Date(CInt(AplikaciaData.ROT.AppRok.Rok), AplikaciaData.ROT.Obdobie, 1))
+        Dim lCriteria = CriteriaOperator.Parse($"{NameOf(tDefiniciaMzdovaPolozka.Viditelnost)}=? And {NameOf(tDefiniciaMzdovaPolozka.PlatnostOd)}<=?", enumViditelnostMzdovychPoloziek.Iba_odchýlky, New Date(CInt(AplikaciaData.ROT.AppRok.Rok), AplikaciaData.ROT.Obdobie, 1))
         ' The user's filter is combined with the base criteria.
         lCriteria = PamHsUzivatelFilter.SpojSCriteriaDefiniciiOdchylok(lUnitOfWorkEcosunPam, lCriteria)
 

@@ -85,7 +85,7 @@ Public Class uPanelGridOznameniaZP
         ' notifications.
         lExportujCSV.SetSourceObject(Uow, colZPpreVykaz)
         Dim i As Integer = 0
-        strName = lExportujCSV.GenerujNazovCSV(enumCharakterDavky.enumPovodna, "601")
+        strName = lExportujCSV.GenerujNazovCSV(enumCharakterDavky.Nová, "601")
         strOutputDir = lExportujCSV.FindOutputDirectory("RL")
         strOutputDir = Path.Combine(strOutputDir, "OznameniaZP_CSV")
         Dim fileName As String = strName

@@ -690,7 +690,7 @@ Namespace EcoSun.Win.Pam
         AplikaciaWin.SplashInit(pom_pocet, "Prebieha výpočet výkazov pre sociálnu poisťovňu", "Výpočet výkazov SP", String.Empty, True)
 
         For Each lorganizacia As tSocPoistovna In lKol
-          lVyp.VypocetVykazZamestnavatelPravidelny(lorganizacia, enumCharakterDavky.I)
+          lVyp.VypocetVykazZamestnavatelPravidelny(lorganizacia, enumCharakterDavky.Nová)
 
           ZamNum = ZamNum + 1
           AplikaciaWin.SplashUpdate(String.Format("Výkaz SP pre : {0} ({1} z {2})", lorganizacia.Nazov, ZamNum, pom_pocet), String.Empty, ZamNum, False)
