@@ -95,6 +95,11 @@ Public Enum enumSposobZadania
     <ComponentModel.Description("Generovanie z úkolov")> Ukolove_listy = 100
     <ComponentModel.Description("Import zo žiadanky")> Ziadanky = 110
     <ComponentModel.Description("Vlastné stravovanie")> Vlastne_stravovanie = 120
+    ' other version's ways, named by 003 (uPanelGridOdchylkyPodlaCisla: the ELKOP premium; uPanelGridRocneZD: the annual
+    ' settlement's tax spread into the months)
+    <ComponentModel.Description("Generovanie prémie ELKOP"), ComponentModel.Browsable(False)> PriGenerovaniPremieELKOP = 130
+    <ComponentModel.Description("Prémia dokopy ELKOP"), ComponentModel.Browsable(False)> PriPremieDokopaELKOP = 131
+    <ComponentModel.Description("Rozvrh z ročného zúčtovania"), ComponentModel.Browsable(False)> RozvrhPlanudoPos = 132
 End Enum
 ''' <summary>
 ''' Vypocet is 0, the value of an unset field. Precerpanie = 100 stands apart from 10 and 20.

@@ -65,16 +65,22 @@ Public Class tPamOdchylky
     ''' iMesiac and iRok under the names that criteria, NameOf and SetPropertyValue use.
     ''' </summary>
     <PersistentAlias("iMesiac")>
-    Public ReadOnly Property Mesiac As Integer
+    Public Property Mesiac As Integer
         Get
             Return iMesiac
         End Get
+        Set(value As Integer)
+            iMesiac = value
+        End Set
     End Property
     <PersistentAlias("iRok")>
-    Public ReadOnly Property Rok As Integer
+    Public Property Rok As Integer
         Get
             Return iRok
         End Get
+        Set(value As Integer)
+            iRok = value
+        End Set
     End Property
 
     Private _odchylka As tDefiniciaMzdovaPolozka

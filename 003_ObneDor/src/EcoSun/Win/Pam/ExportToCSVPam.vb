@@ -105,11 +105,11 @@ Namespace EcoSun.Win.Pam
 
 			' Any other value leaves the previous batch type letter, which is empty on a new
 			' instance.
-			If lCharakterDavky = enumCharakterDavky.Nova Then
+			If lCharakterDavky = enumCharakterDavky.Nová Then
 				charakterDavky = "N"
-			ElseIf lCharakterDavky = enumCharakterDavky.Opravna Then
+			ElseIf lCharakterDavky = enumCharakterDavky.Opravná Then
 				charakterDavky = "O"
-			ElseIf lCharakterDavky = enumCharakterDavky.Dodatocna Then
+			ElseIf lCharakterDavky = enumCharakterDavky.Aditívna Then
 				charakterDavky = "A"
 			End If
 
@@ -672,7 +672,7 @@ Namespace EcoSun.Win.Pam
 
 					' The type is FO for a natural person, PO otherwise, and empty when no own
 					' organisation is set.
-					If vlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+					If vlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
 
 						typSubjektu = "FO"
 
@@ -1091,7 +1091,7 @@ Namespace EcoSun.Win.Pam
 
 				' The birth number is filled only for a natural person; the birth date field below
 				' is always empty.
-				If vlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+				If vlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
 
 					If Not vlastnaOrganizacia.FyzickaOsoba Is Nothing Then
 
@@ -1111,7 +1111,7 @@ Namespace EcoSun.Win.Pam
 
 				Dim typSubjektu As String
 
-				If vlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+				If vlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
 
 					typSubjektu = "FO"
 

@@ -46,9 +46,9 @@ Public Class GenerujUkolOdchylky
             ' entry method, so a rerun finds and updates the same deviation instead of adding a
             ' second one.
             PamOdchylky = ImpUow.FindObject(Of tPamOdchylky)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=? And {2}=? And {3}=? And {4}=?", "PracPomer", "Rok", "Mesiac", "Odchylka", "SposobZadania"),
-                                                                                    pPomer.Oid, ExtensionsString.ToInteger(ImpUow.AplikaciaDataEcoSun.ROT.AppRok.Rok), ImpUow.AplikaciaDataEcoSun.ROT.Obdobie, Odchylka.Oid, enumSposobZadania.UkolLisok))
+                                                                                    pPomer.Oid, ExtensionsString.ToInteger(ImpUow.AplikaciaDataEcoSun.ROT.AppRok.Rok), ImpUow.AplikaciaDataEcoSun.ROT.Obdobie, Odchylka.Oid, enumSposobZadania.Ukolove_listy))
             If PamOdchylky Is Nothing Then
-              PamOdchylky = New tPamOdchylky(ImpUow) With {.PracPomer = pPomer, .Odchylka = Odchylka, .SposobZadania = enumSposobZadania.UkolLisok,
+              PamOdchylky = New tPamOdchylky(ImpUow) With {.PracPomer = pPomer, .Odchylka = Odchylka, .SposobZadania = enumSposobZadania.Ukolove_listy,
                                                             .Rok = ExtensionsString.ToInteger(ImpUow.AplikaciaDataEcoSun.ROT.AppRok.Rok), .Mesiac = ImpUow.AplikaciaDataEcoSun.ROT.Obdobie, .GenerovanaProgramom = True}
             End If
             ' The value is overwritten, not added to, so a rerun replaces it with the current

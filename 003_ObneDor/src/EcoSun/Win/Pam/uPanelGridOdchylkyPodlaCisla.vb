@@ -251,7 +251,7 @@ Public Class uPanelGridOdchylkyPodlaCisla
                 odchylkanovy.GenerovanaProgramom = False
                 odchylkanovy.ImportDochadzky = True
                 odchylkanovy.ImportWinPAM = False
-                odchylkanovy.SposobZadania = enumSposobZadania.PriImporteOdchylok
+                odchylkanovy.SposobZadania = enumSposobZadania.Csv_subor
                 ' aby poslal zmeny do db
                 odchylkanovy.Save()
             End If
