@@ -36,4 +36,7 @@ Public Enum enumDochadzkovySystem
     <DescriptionEN("ANeT")>
     ANeT
 
+    ' another version's attendance system, named by 003 EditPracovnaFunkcia (it shows three skip options for it)
+    <System.ComponentModel.Browsable(False)> DligerElektronicky = 100
+
 End Enum

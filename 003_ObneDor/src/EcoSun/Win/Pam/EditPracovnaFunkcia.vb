@@ -42,7 +42,7 @@ Public Class EditPracovnaFunkcia
         BindXpoCheckEdit(BCheckEditPocitatPremiu, "GenerovatDochPremiu")
         ' The pay item lookup offers only definitions whose visibility is Parametrizovany.
         Dim FilterBPolozkaViditelnostMZ = CriteriaOperator.Parse($"{NameOf(tDefiniciaMzdovaPolozka.Viditelnost)}=?", enumViditelnostMzdovychPoloziek.Parametrizovany)
-        BindXpoLookup(BLookUpEditXpcOdchylka, "CelyNazov", New XPCollectionSun(EditUnitOfWork, GetType(tDefiniciaMzdovaPolozka), FilterBPolozkaViditelnostMZ, New SortProperty() {}), $"{NameOf(tDefiniciaMzdovaPolozka.OdchylkaPrePremiu)}!", NameOf(tDefiniciaMzdovaPolozka.CelyNazov))
+        BindXpoLookup(BLookUpEditXpcOdchylka, "CelyNazov", New XPCollectionSun(EditUnitOfWork, GetType(tDefiniciaMzdovaPolozka), FilterBPolozkaViditelnostMZ, New SortProperty() {}), $"{NameOf(tCisPracFunkciaPam.OdchylkaPrePremiu)}!", NameOf(tDefiniciaMzdovaPolozka.CelyNazov))
 
         ' The three skip options are shown only for this attendance system; otherwise they are
         ' hidden but still bound, so their stored values are left as loaded.

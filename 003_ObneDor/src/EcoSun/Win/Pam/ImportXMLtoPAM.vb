@@ -150,7 +150,7 @@ Public Class ImportXMLtoPAM
                   lDataXml.ZnakPoistenia = enumZnakPoistenia.CS
                 ' An unrecognised sign is still saved, and the notice line marks it as unfilled.
                 Case Else
-                  lDataXml.ZnakPoistenia = enumZnakPoistenia.NeurceneNULL
+                  lDataXml.ZnakPoistenia = enumZnakPoistenia.Nezadaný
               End Select
 
               ' The DataXml fields are Date, so an empty date in the file becomes Date's default
@@ -188,7 +188,7 @@ Public Class ImportXMLtoPAM
               lPamELDP.Opravny = lDataXml.Opravny
               lPamELDP.Odoslany = lDataXml.Odoslany
               lPamELDP.Importovany = lDataXml.Importovany
-              lInfoList.PridajRiadok($"{eldp.poistenec.meno} {eldp.poistenec.priezvisko} - {eldp.poistenec.rc} (číslo PP {lPamPracovnyPomer.Cislo}) doplnený záznam za rok {lDataXml.Rok}", IIf(lDataXml.ZnakPoistenia = enumZnakPoistenia.NeurceneNULL, "nevyplnený znak poistenia", String.Empty).ToString(), EnumObrazok.Informacia)
+              lInfoList.PridajRiadok($"{eldp.poistenec.meno} {eldp.poistenec.priezvisko} - {eldp.poistenec.rc} (číslo PP {lPamPracovnyPomer.Cislo}) doplnený záznam za rok {lDataXml.Rok}", IIf(lDataXml.ZnakPoistenia = enumZnakPoistenia.Nezadaný, "nevyplnený znak poistenia", String.Empty).ToString(), EnumObrazok.Informacia)
             Next
 
             ' Committed once per person, after all of that person's periods. A failure on a later

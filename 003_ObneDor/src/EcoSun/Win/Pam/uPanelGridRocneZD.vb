@@ -32,7 +32,7 @@ Public Class uPanelGridRocneZD
         Dim s As New bStyleFormatConditionStatic
         s.ApplyToRow = True
         With s
-            .Appearance.ForeColor = Drawing.Color.DarkGray
+            .Appearance.ForeColor = System.Drawing.Color.DarkGray
             .Appearance.Options.UseForeColor = True
             .Condition = FormatConditionEnum.Expression
             .Expression = "[VykonatRZD] = false"
@@ -40,7 +40,7 @@ Public Class uPanelGridRocneZD
         MyBase.AddFormatCondition(s)
         Dim sk As New bStyleFormatConditionStatic
         sk.ApplyToRow = True
-        sk.Appearance.ForeColor = Drawing.Color.Black
+        sk.Appearance.ForeColor = System.Drawing.Color.Black
         sk.Appearance.Options.UseForeColor = True
         sk.Condition = FormatConditionEnum.Expression
         sk.Expression = "[VykonatRZD] = true"

@@ -18,7 +18,7 @@ Public Class uPanelGridStravanieFaktury
       Return
     End If
     'Import sa robí IBA do rozpracovanej faktúry.
-    If Faktura.Stav <> Data.ePamStravovanieFakturaStav.rozpracovana Then
+    If Faktura.Stav <> EcoSun.Data.enumPamStavStravovanieFaktura.rozpracovana Then
       MessageBox.Show("Importovať možno iba do rozpracovanej faktúry.",
                       Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
       Return
@@ -83,7 +83,7 @@ Public Class uPanelGridStravanieFaktury
       Return
     End If
     ' Same draft-only rule as import; on any other state no item is recalculated.
-    If Faktura.Stav <> Data.ePamStravovanieFakturaStav.rozpracovana Then
+    If Faktura.Stav <> EcoSun.Data.enumPamStavStravovanieFaktura.rozpracovana Then
       MessageBox.Show("Sadzby možno prepočítať iba na rozpracovanej faktúre.",
                       Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
       Return

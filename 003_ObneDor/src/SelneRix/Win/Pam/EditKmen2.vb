@@ -82,7 +82,7 @@ Partial Public Class EditKmen2
                 ' Dlg starts at its default value, which is not Yes, so when no message box is
                 ' shown both later checks take the No branch.
                 Dim Dlg As MsgBoxResult
-                If lDatumy(0) = enumZdravotnyStav.Dobry_zdravotny_stav AndAlso lDatumy.Count > 1 Then
+                If lDatumy(0) = enumZdravotnyStav.Dobrý_zdravotný_stav AndAlso lDatumy.Count > 1 Then
                     Dlg = MsgBox("Zdravotný stav bol zmenený na 'Dobrý zdravotný stav'." & vbNewLine & "Chcete vymazať predchádzajúce zmeny zdravotného stavu ?" & vbNewLine & "Áno = Vymaže všetky záznamy v parametroch a nastaví 'Dobrý zdravotný stav' od začiatku prac. pomeru, Nie = Doplní do parametrov ďalšiu zmenu zdrav. stavu", vbYesNo, "Záznamy o zmenách zdrav. stavu v parametroch")
                 End If
                 ' Yes removes every non-good status record before the next period, so only
@@ -91,7 +91,7 @@ Partial Public Class EditKmen2
                     Dim lZmazat As List(Of tPamKmenParametre) = (From a In New XPQuery(Of tPamKmenParametre)(CType(EditObject, XPObjectBase).Session)
                                                                  Where a.Rodic.Oid = CType(EditObject, XPObjectBase).Oid AndAlso
                                       a.Od < lprvyDenDalsiehoObdobia AndAlso
-                                      a.ZdravotnyStav <> enumZdravotnyStav.Dobry_zdravotny_stav
+                                      a.ZdravotnyStav <> enumZdravotnyStav.Dobrý_zdravotný_stav
                                                                  Order By a.Od Descending
                                                                  Select a).ToList
 
@@ -107,7 +107,7 @@ Partial Public Class EditKmen2
                                    a.Od >= lprvyDenDalsiehoObdobia
                                                                 Order By a.Od Descending
                                                                 Select a).ToList
-                    If lDatumy(0) <> enumZdravotnyStav.Dobry_zdravotny_stav AndAlso lDatumy.Count > 1 AndAlso lZmena.Count > 0 Then 'Ak je posledny zdravotny stav iny ako "Dobry" a mame aj nejaky predosly, tak potrebujeme, aby sme chceli vymazat historiu, ak bola urobena nejaka zmena
+                    If lDatumy(0) <> enumZdravotnyStav.Dobrý_zdravotný_stav AndAlso lDatumy.Count > 1 AndAlso lZmena.Count > 0 Then 'Ak je posledny zdravotny stav iny ako "Dobry" a mame aj nejaky predosly, tak potrebujeme, aby sme chceli vymazat historiu, ak bola urobena nejaka zmena
                         Dlg = MsgBox("Zdravotný stav bol zmenený na '" & lDatumy(0).ToString.Replace("_", " ") & "'." & vbNewLine & "Chcete tento zdravotný stav prepísať na všetky nasledujúce obdobia ktoré už boli vytvorené ?" & vbNewLine & "Áno = Prepíše tento zdravotný stav na všetkých nasledujúcich obdobiach, Nie = Prepíše tento zdravotný stav iba na aktuálnom období", vbYesNo, "Zmeny zdrav. stavu v parametroch")
                     End If
                     ' Dlg can only be Yes here from the prompt above; the later records are
@@ -134,8 +134,8 @@ Partial Public Class EditKmen2
                                 ' group {good, protective regime} and the group {levy degree 1, 2,
                                 ' 3}; e.g. Dobry to Odvod_1 marks it, Odvod_2 to Odvod_3 does not.
                                 Select Case lDatumy(1)
-                                    Case enumZdravotnyStav.Dobry_zdravotny_stav, enumZdravotnyStav.Cerpanie_ochranneho_rezimu
-                                        If lDatumy(0) <> enumZdravotnyStav.Dobry_zdravotny_stav AndAlso lDatumy(0) <> enumZdravotnyStav.Cerpanie_ochranneho_rezimu Then
+                                    Case enumZdravotnyStav.Dobrý_zdravotný_stav, enumZdravotnyStav.Cerpanie_ochranneho_rezimu
+                                        If lDatumy(0) <> enumZdravotnyStav.Dobrý_zdravotný_stav AndAlso lDatumy(0) <> enumZdravotnyStav.Cerpanie_ochranneho_rezimu Then
                                             NastavPrepocitatOdvody()
                                         End If
                                     Case enumZdravotnyStav.Odvod_1_stupen, enumZdravotnyStav.Odvod_2_stupen, enumZdravotnyStav.Odvod_3_stupen
