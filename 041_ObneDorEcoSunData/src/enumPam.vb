@@ -126,6 +126,11 @@ Public Enum enumFaktor
     <ComponentModel.Description("Úroveň a oblasť zodpovednosti")> Úroveň_oblasť_zodpovednosti
     <ComponentModel.Description("Snaha a náročnosť pozície")> Snaha_náročnosť_pozície
     <ComponentModel.Description("Pracovné podmienky")> Pracovné_podmienky
+    ' the factors by number, as 003 uPanelGridHodnotenieFaktory colours them
+    <ComponentModel.Browsable(False)> F1 = Zložitosť
+    <ComponentModel.Browsable(False)> F2 = Úroveň_oblasť_zodpovednosti
+    <ComponentModel.Browsable(False)> F3 = Snaha_náročnosť_pozície
+    <ComponentModel.Browsable(False)> F4 = Pracovné_podmienky
 End Enum
 
 ''' <summary>

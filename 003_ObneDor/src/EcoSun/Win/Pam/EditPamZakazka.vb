@@ -29,8 +29,8 @@ Public Class EditPamZakazka
     Private Sub InitProperties()
         BindXpoTextEdit(BCalcEditPocetHodin, NameOf(tPamZakazka.PocetHodin))
         BindXpoTextEdit(BCalcEditPercent, NameOf(tPamZakazka.Percent))
-        BindSearchLookUpEdit(BSearchLookUpEditXnoZamestnanec, $"{NameOf(tPamZakazka.Zamestnanec)}.{NameOf(tZamestnanec.CeleMenoBezFunkcie)}", New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tPamPracovnyPomer)), $"PracPomer!", {NameOf(tPamPracovnyPomer.Cislo), $"{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tZamestnanec.PriezviskoMenoTitul)}", $"{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tZamestnanec.CeleMenoBezFunkcie)}"}, 0)
-        BindSearchLookUpEdit(BSearchLookUpEditXnoZakazka, $"{NameOf(tPripad.Popis)}", New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tPripad), CriteriaOperator.Parse($"{NameOf(tPripad.Typ)}=?", eTypPripadu.Zakazka), False), "Zakazka!", {NameOf(tPripad.Cislo), NameOf(tPripad.Popis)}, 0)
+        BindSearchLookUpEdit(BSearchLookUpEditXnoZamestnanec, $"{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tZamestnanec.CeleMenoBezFunkcie)}", New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tPamPracovnyPomer)), $"PracPomer!", {NameOf(tPamPracovnyPomer.Cislo), $"{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tZamestnanec.PriezviskoMenoTitul)}", $"{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tZamestnanec.CeleMenoBezFunkcie)}"}, 0)
+        BindSearchLookUpEdit(BSearchLookUpEditXnoZakazka, $"{NameOf(tPripad.Popis)}", New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tPripad), CriteriaOperator.Parse($"{NameOf(tPripad.Typ)}=?", eTypPripadu.Zákazka), False), "Zakazka!", {NameOf(tPripad.Cislo), NameOf(tPripad.Popis)}, 0)
         ' Only new records get the current period; existing ones keep their saved month and year.
         If EditObject.NovyZaznam Then
             CType(EditObject, tPamZakazka).Mesiac = EditUnitOfWork.AplikaciaData.ROT.Obdobie
