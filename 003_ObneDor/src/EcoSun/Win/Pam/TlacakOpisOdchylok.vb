@@ -31,12 +31,12 @@ Public Class TlacakOpisOdchylok
         InitializeComponent()
         BEnumGridLookUpEditOpisPodla.SetParams(Nothing, Nothing, GetType(enumOpisPodla), False)
         ' The defaults are: by employee, sorted by number, listing deviations.
-        Me.BEnumGridLookUpEditOpisPodla.EditValue = enumOpisPodla._0_PoZamestnancoch
+        Me.BEnumGridLookUpEditOpisPodla.EditValue = enumOpisPodla.Podľa_zamestnanca
         BEnumGridLookUpEditTriedenie.SetParams(Nothing, Nothing, GetType(enumTriedenieCisloZamestnanec), False)
-        Me.BEnumGridLookUpEditTriedenie.EditValue = enumTriedenieCisloZamestnanec._1_Cisla
+        Me.BEnumGridLookUpEditTriedenie.EditValue = enumTriedenieCisloZamestnanec.Čísla_PP
         BEnumGridLookUpEditOdchNepr.SetParams(Nothing, Nothing, GetType(enumOdchylkaNepritomnost), False)
-        Me.BEnumGridLookUpEditOdchNepr.EditValue = enumOdchylkaNepritomnost._0_Odchylka
-        Me.TypTlacenia = eTypTlaceniaTlacak._1Preview
+        Me.BEnumGridLookUpEditOdchNepr.EditValue = enumOdchylkaNepritomnost.Odchýlky
+        Me.TypTlacenia = eTypTlaceniaTlacak.Report
         Me.Uow = New UnitOfWorkEcoSun(DirectCast(oAplikaciaWin, AplikaciaWin).AplikaciaData)
     End Sub
 
@@ -130,13 +130,13 @@ Public Class TlacakOpisOdchylok
                 ' reports below read different types.
                 PripravMainKolekciuPodlaTypu(odkial, GetType(tPamOdchylky))
                 Select Case CType(BEnumGridLookUpEditOpisPodla.EditValue, enumOpisPodla)
-                    Case enumOpisPodla._0_PoZamestnancoch
+                    Case enumOpisPodla.Podľa_zamestnanca
                         If CInt(BEnumGridLookUpEditTriedenie.EditValue) = 1 Then
                             PripravReport("RPT_OpisOdchylokCisZamestnanec", Me.oTlacakTree.NodeNazov, Nothing, Nothing, Nothing, Nothing, False)
                         Else
                             PripravReport("RPT_OpisOdchylokZamestnanec", Me.oTlacakTree.NodeNazov, Nothing, Nothing, Nothing, Nothing, False)
                         End If
-                    Case enumOpisPodla._1_PoDruhochOdchylok
+                    Case enumOpisPodla.Podľa_druhu
                         If CInt(BEnumGridLookUpEditTriedenie.EditValue) = 1 Then
                             PripravReport("RPT_OpisOdchylokDruhCislo", Me.oTlacakTree.NodeNazov, Nothing, Nothing, Nothing, Nothing, False)
                         Else
@@ -148,13 +148,13 @@ Public Class TlacakOpisOdchylok
             Else
                 PripravMainKolekciuPodlaTypu(odkial, GetType(tPamNepritomnost))
                 Select Case CType(BEnumGridLookUpEditOpisPodla.EditValue, enumOpisPodla)
-                    Case enumOpisPodla._0_PoZamestnancoch
+                    Case enumOpisPodla.Podľa_zamestnanca
                         If CInt(BEnumGridLookUpEditTriedenie.EditValue) = 1 Then
                             PripravReport("RPT_OpisNepritomnostCisZamestnanec", Me.oTlacakTree.NodeNazov, Nothing, Nothing, Nothing, Nothing, False)
                         Else
                             PripravReport("RPT_OpisNepritomnostZamestnanec", Me.oTlacakTree.NodeNazov, Nothing, Nothing, Nothing, Nothing, False)
                         End If
-                    Case enumOpisPodla._1_PoDruhochOdchylok
+                    Case enumOpisPodla.Podľa_druhu
                         ' Absences grouped by type use a single report for both sort orders.
                         PripravReport("RPT_OpisNepritomnostDruh", Me.oTlacakTree.NodeNazov, Nothing, Nothing, Nothing, Nothing, False)
                     Case Else
