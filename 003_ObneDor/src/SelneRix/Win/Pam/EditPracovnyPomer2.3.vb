@@ -19,35 +19,6 @@ Namespace EcoSun.Win.Pam
 Partial Public Class EditPracovnyPomer2
     Inherits ObneDor.Fw.Win._frmEditDetail
 
-    Friend WithEvents BDateEditZaciatok As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents BEnumGridLookUpEditDruhPracPomeru As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BLookUpEditPlanovaciKalendar As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BSearchLookUpEditObecPracoviska As ObneDor.Fw.Win.bSearchLookUpEditXno
-    Friend WithEvents BLookUpEditDruhZamestnania As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLookUpEditDruhRLFO As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BCheckEditNepravidelnyPrijem As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BEnumGridLookUpEditNaDobu As ObneDor.Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BCheckEditNaUcet As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BLookUpEditXnoBankovyUcet As ObneDor.Fw.Win.bLookUpEditXno
-    Friend WithEvents BDateEditDobaUrcitaDo As ObneDor.Fw.Win.bDateEdit
-    Friend WithEvents lcNeplatitNevycDov As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LCSposobOdmenDohody As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents LCNeodhlasovatZP As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents tabMzdovePolozky As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabNepritomnost As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabOdchylky As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabDDS As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabELDP As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabRLFO As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabPrilohy As ObneDor.Fw.Win.bXtraTabPage
-    Private WithEvents BCheckEditObecPolicajt As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BTextEditMiestoVykonuPrace As DevExpress.XtraEditors.ButtonEdit
-    Friend WithEvents tabInfoKartaObcanaEU As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabInfoKartaObcana3Krajin As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents tabRozdeleneHS As ObneDor.Fw.Win.bXtraTabPage
-    Friend WithEvents BCheckEditTrenerRFO As ObneDor.Fw.Win.bCheckEdit
-    Friend WithEvents BComboBoxEditNczdOd As ObneDor.Fw.Win.bComboBoxEdit
-    Friend WithEvents BComboBoxEditNczdDo As ObneDor.Fw.Win.bComboBoxEdit
 
 #Region " Methods "
 
