@@ -48,7 +48,7 @@ Public Class TlacakPrevzatiePasky
             Me.BCheckEditAjVyplataHotovost.EditValue = True
             Me.BCheckEditAjPaskyElektronicky.EditValue = False
             Me.BEnumGridLookUpEditTriedenie.SetParams(Nothing, Nothing, GetType(enumTriedeniePriemery), False)
-            Me.BEnumGridLookUpEditTriedenie.EditValue = enumTriedeniePriemery.Zamestnanca
+            Me.BEnumGridLookUpEditTriedenie.EditValue = enumTriedeniePriemery.ČíslaPP
             ' This must follow the Uow assignment, because its queries use that unit of work.
             BindingByIndex()
         End If
@@ -110,14 +110,14 @@ Public Class TlacakPrevzatiePasky
                     End If
                 End If
                 Select Case CType(Me.BEnumGridLookUpEditTriedenie.EditValue, Integer)
-                    Case enumTriedeniePriemery.Zamestnanca
+                    Case enumTriedeniePriemery.ČíslaPP
                         Utriedenie.Add(New SortProperty(String.Format("{0}.{1}", "PracPomer", "Cislo"), DevExpress.Xpo.DB.SortingDirection.Ascending))
-                    Case enumTriedeniePriemery.Priezvisko
+                    Case enumTriedeniePriemery.Priezviska
                         Utriedenie.Add(New SortProperty(String.Format("{0}.{1}.{2}", "PracPomer", "Zamestnanec", "Priezvisko"), DevExpress.Xpo.DB.SortingDirection.Ascending))
-                    Case enumTriedeniePriemery.HsPracZamestnanec
+                    Case enumTriedeniePriemery.HS_ČíslaPP
                         Utriedenie.Add(New SortProperty(String.Format("{0}.{1}.{2}", "PracPomer", "Parametre", "HSVyplMiesto"), DevExpress.Xpo.DB.SortingDirection.Ascending))
                         Utriedenie.Add(New SortProperty(String.Format("{0}.{1}", "PracPomer", "Cislo"), DevExpress.Xpo.DB.SortingDirection.Ascending))
-                    Case enumTriedeniePriemery.HsPracPriezvisko
+                    Case enumTriedeniePriemery.HS_Priezviska
 
                         Utriedenie.Add(New SortProperty(String.Format("{0}.{1}.{2}", "PracPomer", "Parametre", "HSVyplMiesto"), DevExpress.Xpo.DB.SortingDirection.Ascending))
                         Utriedenie.Add(New SortProperty(String.Format("{0}.{1}.{2}", "PracPomer", "Zamestnanec", "Priezvisko"), DevExpress.Xpo.DB.SortingDirection.Ascending))
@@ -151,11 +151,11 @@ Public Class TlacakPrevzatiePasky
                     ' The report must match the sort order. Sorts grouped by centre use the
                     ' reports grouped by HSVyplMiesto, and the two plain sorts share one report.
                     Select Case CType(Me.BEnumGridLookUpEditTriedenie.EditValue, Integer)
-                        Case enumTriedeniePriemery.HsPracZamestnanec
+                        Case enumTriedeniePriemery.HS_ČíslaPP
                             PripravReport("RPT_PotvrdeniePrevzatiaPasky", Me.oTlacakTree.NodeNazov, Nothing, Nothing, Nothing, Nothing, False)
-                        Case enumTriedeniePriemery.HsPracPriezvisko
+                        Case enumTriedeniePriemery.HS_Priezviska
                             PripravReport("RPT_PotvrdeniePrevzatiaPaskyPriez", Me.oTlacakTree.NodeNazov, Nothing, Nothing, Nothing, Nothing, False)
-                        Case enumTriedeniePriemery.Zamestnanca, enumTriedeniePriemery.Priezvisko
+                        Case enumTriedeniePriemery.ČíslaPP, enumTriedeniePriemery.Priezviska
                             PripravReport("RPT_PotvrdeniePrevzatiaPaskySpolu", Me.oTlacakTree.NodeNazov, Nothing, Nothing, Nothing, Nothing, False)
                     End Select
                 Case 160
@@ -176,9 +176,9 @@ Public Class TlacakPrevzatiePasky
     Private Sub BEnumGridLookUpEditTriedenie_SelectedIndexChanged(sender As Object, e As EventArgs) Handles BEnumGridLookUpEditTriedenie.SelectedIndexChanged
         Select Case CType(Me.BEnumGridLookUpEditTriedenie.EditValue, enumTriedeniePriemery)
 
-            Case enumTriedeniePriemery.HsPracZamestnanec, enumTriedeniePriemery.HsPracPriezvisko
+            Case enumTriedeniePriemery.HS_ČíslaPP, enumTriedeniePriemery.HS_Priezviska
                 Me.LCHSNovaStrana.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-            Case enumTriedeniePriemery.Zamestnanca, enumTriedeniePriemery.Priezvisko
+            Case enumTriedeniePriemery.ČíslaPP, enumTriedeniePriemery.Priezviska
                 Me.LCHSNovaStrana.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
         End Select
     End Sub
