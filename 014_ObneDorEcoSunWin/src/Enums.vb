@@ -25,6 +25,28 @@ Public Enum eTlacCezKlaves
     Klaves = 1
     AltPlusKlaves = 2
     Ziadny = 3
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> Ctrl = 10
+    <System.ComponentModel.Browsable(False)> Shift = 11
+    <System.ComponentModel.Browsable(False)> Shift_KlavesaS = 12
+    <System.ComponentModel.Browsable(False)> Hlavny = 13
+    <System.ComponentModel.Browsable(False)> Pridavny = 14
+    <System.ComponentModel.Browsable(False)> PDF = 15
+    <System.ComponentModel.Browsable(False)> TlacSubor = 16
+    <System.ComponentModel.Browsable(False)> PredvolenaTlaclaren = 17
+    <System.ComponentModel.Browsable(False)> RovnakaTlaclaren = 18
+    <System.ComponentModel.Browsable(False)> NovaTlaclaren = 19
+    <System.ComponentModel.Browsable(False)> Novy = 20
+    <System.ComponentModel.Browsable(False)> Alebo = 21
+    <System.ComponentModel.Browsable(False)> Bez = 22
+    <System.ComponentModel.Browsable(False)> DokladPI = 23
+    <System.ComponentModel.Browsable(False)> E_mailDodavatel = 24
+    <System.ComponentModel.Browsable(False)> EditForm = 25
+    <System.ComponentModel.Browsable(False)> ListForm = 26
+    <System.ComponentModel.Browsable(False)> eTlacAltCtrl = 27
+    <System.ComponentModel.Browsable(False)> eTlacNovy = 28
+    <System.ComponentModel.Browsable(False)> Klavesa = Klaves
+    <System.ComponentModel.Browsable(False)> eTlacAlt = AltPlusKlaves
 End Enum
 
 Public Enum eRezimPaneluStromKat

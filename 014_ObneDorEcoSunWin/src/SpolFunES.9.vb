@@ -27,6 +27,8 @@ Partial Public Module SpolFunES
         FV = 1
         FD = 2
         PFD = 3
+        ' s13g002f: names of the other data version the document windows (002, issue 23) use
+        <System.ComponentModel.Browsable(False)> OasisSkladTovaru = 4
     End Enum
 
 End Module

@@ -15,6 +15,8 @@ End Enum
 
 Public Enum enumGridStatusBar
     Zobrazit = Moznosti.Zobrazit
+    ' s13g002f: 002's GridOVPFD designer names the shown bar so
+    [Select] = Moznosti.Zobrazit
 End Enum
 
 Public Enum eGridStatusBarTextZoznam

@@ -255,6 +255,11 @@ Public Enum eCharakterKarty
     Obal = 10                    'IN ua_base.DIS__CharakterKarty 
     Komis = 20                   'IN ua_base.DIS__CharakterKarty 
     Neskladová = 30              'IN ua_base.DIS__CharakterKarty 
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> JCD = 40
+    <System.ComponentModel.Browsable(False)> Sluzba = 41
+    <System.ComponentModel.Browsable(False)> kskcVlastnySortiment = 42
+    <System.ComponentModel.Browsable(False)> kskcVlastnyvyrobok = 43
 End Enum
 
 #End Region
@@ -418,6 +423,9 @@ Public Enum eCharakterCeny
     <DescriptionEN("Do not use")> Nepoužívať = 20
     ' r5c: TBGDocuxWatcher (014) names
     BezDph = 30
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> Predajna = 40
+    <System.ComponentModel.Browsable(False)> ZADPH = 41
 End Enum
 
 #End Region
@@ -489,6 +497,12 @@ Public Enum eCenoveHladiny
     <Description("Nákupná cena s ON")> Nákupná_cena_s_ON = 40
     <Description("Z dokladu")> zDokladu = 50
     <Description("Žiadna cena")> Žiadna_cena = 0
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <Browsable(False)> <Description("S overhead")> SOverhead = 60
+    <Browsable(False)> <Description("Minimálna s overhead")> MinimSOverhead = 61
+    <Browsable(False)> <Description("Plná možná predajná cena")> PlnaMoznaPredajnaCena = 62
+    <Browsable(False)> <Description("Plná možná predajná cena s overhead")> PlnaMoznaPredajnaCenaSOverhead = 63
+    <Browsable(False)> <Description("Maloobchodná")> MaloobchodnU = 64
 End Enum
 
 Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu
@@ -503,6 +517,14 @@ Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu
     [Sada] = 80                 'aktuálny riadok Sady (Tovaru)
     [KomponentSady] = 90        'aktuálny riadok Komponenty (Komponenty Sady)
     [KomponentSadyVymazany] = 100  'vymazaný riadok Komponenty (Komponenty Sady)
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> Vyroba = 110
+    <System.ComponentModel.Browsable(False)> Lavicka = 111
+    <System.ComponentModel.Browsable(False)> PK = 112
+    <System.ComponentModel.Browsable(False)> PV = 113
+    <System.ComponentModel.Browsable(False)> PS = 114
+    <System.ComponentModel.Browsable(False)> Su = 115
+    <System.ComponentModel.Browsable(False)> SS = 116
 End Enum
 
 ''' <summary>
@@ -522,6 +544,10 @@ Public Enum eCharakterPolozkyDph
     [JCD] = 80
     ' Named by 014's uPanelGridDPH (r5d).
     <Description("Zľava")> ZlavaDrop = 90
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <Description("Potvrdený predpis DPH")> PotvrdenyPredpisDph = 100
+    <Description("Vrátená záloha")> VratenaZaloha = 110
+    <Description("Vystavená FA daňová záloha")> VystavenaFaDaZaloha = 120
 End Enum
 
 #End Region

@@ -25,6 +25,9 @@ Public Enum eJUPV
     Príjem = 1
     Výdaj = 2
     Oboje = 3 ' r5e: both directions (EditPenaznyDennikBase movement lookups)
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> PV = 10
+    <System.ComponentModel.Browsable(False)> VP = 11
 End Enum
 ''' <summary> 1. časť agendy účtovníctva - jednoduché účtovníctvo Pokladňa, Banka, Priebežná položka Ostatné (vrátane miezd), Sociálny fond </summary>
 Public Enum eJUagenda
@@ -103,6 +106,20 @@ Public Enum eFaSkl
     ''' Dual is declared last but has the value 0, so an unset eFaSkl holds Dual.
     ''' </summary>
     Dual = 0
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> Nezadane = 10
+    <System.ComponentModel.Browsable(False)> DL = 11
+    <System.ComponentModel.Browsable(False)> FenrevelShop = 12
+    <System.ComponentModel.Browsable(False)> FixSkl = 13
+    <System.ComponentModel.Browsable(False)> SkladOdberatelPokladni_Volajuci = 14
+    <System.ComponentModel.Browsable(False)> Dodaciel = 15
+    <System.ComponentModel.Browsable(False)> Odberatel_Sklad = 16
+    <System.ComponentModel.Browsable(False)> NAskl = 17
+    <System.ComponentModel.Browsable(False)> FaDosla = 18
+    <System.ComponentModel.Browsable(False)> SkladOdber = 19
+    <System.ComponentModel.Browsable(False)> Pelvino = 20
+    <System.ComponentModel.Browsable(False)> Predajny = 21
+    <System.ComponentModel.Browsable(False)> Ina = 22
 End Enum
 ''' Položky účtovného dokladu sa generujú Hromadný (=nič), Po skladoch, Po dokladoch
 Public Enum eGenerSkladDoklad
@@ -166,6 +183,12 @@ Public Enum eFormaUhrady
     ' r5e: EditSaldoUhrada: payments read from a GPC bank statement, and an unset form
     <Description("GPC")> GPC = 100
     <Description("Nedefinovaná")> Nedefinovane = 101
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <Description("Slovenská pošta s PZ zúčtovaním")> SlovenskaPostaSPZuctovanim = 110
+    <Description("Poštou")> Postou = 111
+    <Description("Registrované stvrdenie pošte")> RegistrovaneStvrdeniePoste = 112
+    <Description("Vysporiadanie")> Vysporiadanie = 113
+    <Description("Prevod vopred")> cPrevod_vopred = 114
 End Enum
 Public Enum eFormaUhradyOrg
     ''' <summary>
@@ -403,6 +426,8 @@ Public Enum eDruhPlatidla
     ''' Kept at 91, apart from the 0 to 5 tender types.
     ''' </summary>
     <Description("Centové vyrovnanie")> CentoveVyrovnanie = 91
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> _0_BezPlatidla = 99
 End Enum
 
 Public Enum eEshopStavProduktu
@@ -435,6 +460,9 @@ Public Enum eDphVypocet
     POLOZKA = 50
     DOKLAD_FENREVEL = 60
     PlatnaCena = 70
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <Browsable(False)> <Description("Z ceny, DPH nepočítať")> zCenyNepocitat = 80
+    <Browsable(False)> <Description("Z ceny s DPH, DPH nepočítať")> zCenyDphNepocitat = 90
 End Enum
 
 Public Enum eDmvZmenaSadzbyPreKategoriu

@@ -244,6 +244,10 @@ Public Enum eTypZbernyDoklad
     ZbernyDL = 10
     <System.ComponentModel.Description("Zberná FA")>
     ZbernaFA = 20
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> VF = 30
+    <System.ComponentModel.Browsable(False)> Vydajka = 31
+    <System.ComponentModel.Browsable(False)> PrijemkovaZberna = 32
 End Enum
 
 Public Enum eTypZbernaPolozka
@@ -774,6 +778,9 @@ Public Enum eSuvisiaceKartyDoklady
     <System.ComponentModel.Description("Výdaj externý (VE, OBJD)")>
     <ObneDor.Fw.Data.DescriptionEn("External picking (VE, OBJD)")>
     VydajExterny = 2
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> pouzivatNaPrijemneDoklady = 10
+    <System.ComponentModel.Browsable(False)> pouzivatNaVydajneDoklady = 11
 End Enum
 
 Public Enum eTypReklamacie
@@ -1118,6 +1125,9 @@ Public Enum eTypKarty
     Komis = 20
     Neskladová = 30
     Sada = 31
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> RegistrovanyTovar = 40
+    <System.ComponentModel.Browsable(False)> Komodita = 41
 End Enum
 
 Public Enum eTypMJ
@@ -1129,6 +1139,11 @@ Public Enum eTypMJ
     ObalNeoddeliteľný = 3
     ' Added for 014 (TerminalEanBrinotiaHT682 finds a further unit by its EAN).
     Ean = 4
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> Ostatna = 10
+    <System.ComponentModel.Browsable(False)> PoctovaMJ = 11
+    <System.ComponentModel.Browsable(False)> Sustava = 12
+    <System.ComponentModel.Browsable(False)> Vydaj = 13
 End Enum
 
 Public Enum eTypMJPV
@@ -1222,4 +1237,40 @@ Public Enum eTpoh
     VyrVydajky = 760
     <System.ComponentModel.Description("Výrobné príjemky")>
     VyrPrijemky = 770
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("N")> N = 900
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("IM")> IM = 901
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("R")> R = 902
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Nakupky_11")> Nakupky_11 = 903
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Ponuky_51")> Ponuky_51 = 904
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Predajky_56")> Predajky_56 = 905
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Objednavky")> Objednavky = 906
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("eVyroba")> eVyroba = 907
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("eVyrobaBezBaliciehoMat")> eVyrobaBezBaliciehoMat = 908
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("eVyrobaSBalicimMaterialom")> eVyrobaSBalicimMaterialom = 909
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Shop_Vyroba")> Shop_Vyroba = 910
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Pohyb_budovy_z_isu")> Pohyb_budovy_z_isu = 911
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("TOVAR_VYDAJ_PREDAJ_S_DPH")> TOVAR_VYDAJ_PREDAJ_S_DPH = 912
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("tpSklad")> tpSklad = 913
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("OdPriillTD1")> OdPriillTD1 = 914
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Ponuka_odberatelovi")> Ponuka_odberatelovi = 915
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Dodávateľská_faktúra_prijatá")> Dodávateľská_faktúra_prijatá = 916
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("VyberUhradyOP")> VyberUhradyOP = 917
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("vyberUhradyoPF")> vyberUhradyoPF = 918
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("vf")> vf = 919
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("OBJV")> OBJV = 920
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("OBJD")> OBJD = 921
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Tlac")> Tlac = 922
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Vygenerovanie")> Vygenerovanie = 923
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("VyrobneDodavky")> VyrobneDodavky = 924
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("PrijemnaFaktura")> PrijemnaFaktura = 925
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("OdberProduktu")> OdberProduktu = 926
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("PrijemKFenrevelPriyemky")> PrijemKFenrevelPriyemky = 927
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Fenrevel_vram_prijem_produk_do_skladu")> Fenrevel_vram_prijem_produk_do_skladu = 928
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Fenrevel_Objednavka_Vydaj")> Fenrevel_Objednavka_Vydaj = 929
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Fenrevel_Objednavka_Prijem")> Fenrevel_Objednavka_Prijem = 930
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Doklad")> Doklad = 931
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Vydaj_zo_sarze")> Vydaj_zo_sarze = 932
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Claney_pohyb")> Claney_pohyb = 933
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("FA_Vydana")> FA_Vydana = 934
 End Enum

@@ -8,6 +8,10 @@ Public NotInheritable Class PaletySsccSluzba
         IbaEtikety
         ObalyNaDoklade
         Zmiesany
+        ' s13g002f: names of the other data version the document windows (002, issue 23) use
+        <System.ComponentModel.Browsable(False)> OdlozeneObaly = 10
+        <System.ComponentModel.Browsable(False)> OdlozeneVyrobky = 11
+        <System.ComponentModel.Browsable(False)> KeepSync = 12
     End Enum
 
     Private Sub New()

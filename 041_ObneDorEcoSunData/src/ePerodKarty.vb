@@ -9,6 +9,17 @@ Public Enum eKreditObmedzenie
     <Description("Nedovoliť vystaviť")> <DescriptionEN("Do not allow issuing")> NedovolVystavit = 1
     <Description("Upozorniť")> <DescriptionEN("Warn")> UpozorniPriVystaveni = 2
     <Description("Vystaviť len hotovostné")> <DescriptionEN("Issue cash-only documents")> VystavitLenHotovostne = 3
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <Browsable(False)> VOL = ZiadneObmedzenie
+    <Browsable(False)> Nič = ZiadneObmedzenie
+    <Browsable(False)> ZAKAZ = NedovolVystavit
+    <Browsable(False)> ZakazatVydaj = NedovolVystavit
+    <Browsable(False)> VAROVANIE = UpozorniPriVystaveni
+    <Browsable(False)> Info = UpozorniPriVystaveni
+    <Browsable(False)> <Description("Overenie")> OVERENIE = 10
+    <Browsable(False)> <Description("Napevno vypnutý")> NapevnoVypnuty = 11
+    <Browsable(False)> <Description("Obmedzenie čiastočné")> ObmedzenieCiastocne = 12
+    <Browsable(False)> <Description("Koniec platnosti")> KoniecPlatnosti = 13
 End Enum
 
 ''' <summary>

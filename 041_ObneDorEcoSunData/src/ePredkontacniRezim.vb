@@ -4,6 +4,9 @@ Public Enum eKohoPredkontovat
 	DL
 	FADL
 	FA
+	' s13g002f: names of the other data version the document windows (002, issue 23) use
+	<System.ComponentModel.Browsable(False)> OdberatelskyUonline = 10
+	<System.ComponentModel.Browsable(False)> Dodanie = 11
 End Enum
 
 ''' <summary>

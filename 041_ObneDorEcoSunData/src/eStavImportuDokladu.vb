@@ -12,4 +12,6 @@ Public Enum eStavImportuDokladu
     Skontrolovany = 20
     ' r5c: TBGDocuxWatcher (014) names
     CerpalDoFinancii = 30
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> NoveUpravenyPoImporte = Skontrolovany
 End Enum

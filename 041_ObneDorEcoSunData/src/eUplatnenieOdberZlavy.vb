@@ -14,4 +14,7 @@ Public Enum eUplatnenieOdberZlavy
     <ComponentModel.Description("Program automaticky uplatní zľavu")>
     <DescriptionEN("Apply discount automatically")>
     Zlava_automaticky
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> Neuplatnovat = 10
+    <System.ComponentModel.Browsable(False)> Vybrat_pri_predani = 11
 End Enum

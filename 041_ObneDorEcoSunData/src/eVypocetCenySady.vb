@@ -8,4 +8,8 @@ Public Enum eVypocetCenySady
     CenyNaKomponentoch
     <ComponentModel.Description("Cena vypočítaná z komponentov")>
     CenaZKomponent
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> podlaCenySady = 10
+    <System.ComponentModel.Browsable(False)> podlaHodnoty = 11
+    <System.ComponentModel.Browsable(False)> uplatnit = 12
 End Enum

@@ -17,4 +17,7 @@ Public Enum eZakazkyNaPolozkach
     <ComponentModel.Description("Na položkách pri vystavených dokladoch, inak na hlavičkách")>
     <DescriptionEN("On issued document items, otherwise headers")>
     naPolozkachVystavenychDokladovInakNaHlavickach = 3
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> ZakazkyNaPolozkach = 10
+    <System.ComponentModel.Browsable(False)> ZakazkyNaPolozkachAObjednavky = 11
 End Enum

@@ -58,4 +58,7 @@ Public Enum eZdrojOBJD
     <ComponentModel.Description("Helios API")>
     HeliosApi = 170 '  2025-07-15 zmena
 
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> ImportCSVJ_30 = 180
+    <System.ComponentModel.Browsable(False)> ImportCSVP_40 = 181
 End Enum

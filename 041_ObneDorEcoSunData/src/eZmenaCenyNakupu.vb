@@ -14,4 +14,7 @@ Public Enum eZmenaCenyNakupu
     <Description("Posledná nákupná cena s ON")>
     <DescriptionEN("Last purchase price incl. acquisition costs")>
     PoslednaNakupCenaON
+    ' s13g002f: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> Kazdy_nakup = 10
+    <System.ComponentModel.Browsable(False)> o2NaKarteTlac = 11
 End Enum

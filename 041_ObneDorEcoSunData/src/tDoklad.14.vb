@@ -193,6 +193,9 @@ Partial Public MustInherit Class tDoklad
         ' First and second download of the document's scan (TerminalEanAndroidDorraTix, Pelvino: the second writes NazovScan2).
         <ComponentModel.Description("Prvé stiahnutie")> Prvy = 70
         <ComponentModel.Description("Druhé stiahnutie")> Druhe = 80
+        ' s13g002f: names of the other data version the document windows (002, issue 23) use
+        <System.ComponentModel.Browsable(False)> ak_NE = 90
+        <System.ComponentModel.Browsable(False)> ZmenenyStav = 91
     End Enum
 
     Public Enum eAkyCiselnyRad As Integer

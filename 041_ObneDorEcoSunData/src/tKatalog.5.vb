@@ -405,6 +405,8 @@ Partial Public Class tKatalog : Inherits XpoEcoSunStav : Implements IOasisCeny, 
         Ziadny
         Sumarny
         [Variant]
+        ' s13g002f: names of the other data version the document windows (002, issue 23) use
+        <System.ComponentModel.Browsable(False)> ArticloveKarty_10 = 10
     End Enum
 
     ''' <summary>

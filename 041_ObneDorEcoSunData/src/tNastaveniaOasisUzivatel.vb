@@ -756,6 +756,8 @@ Public Class tNastaveniaOasisUzivatel
         ''' </summary>
         <DescriptionEN("Not defined")>
         Nedefinovane = -1
+        ' s13g002f: names of the other data version the document windows (002, issue 23) use
+        <System.ComponentModel.Browsable(False)> KatCisDohladatVPriradeniOrg = 10
     End Enum
 
     ''' <summary>
@@ -791,6 +793,8 @@ Public Class tNastaveniaOasisUzivatel
         ''' </summary>
         <DescriptionEN("Not defined")>
         Nedefinovane = -1
+        ' s13g002f: names of the other data version the document windows (002, issue 23) use
+        <System.ComponentModel.Browsable(False)> KatCisDohladatVPriradeniOrg = 10
     End Enum
 
     Private _predajPodCenu As ePredajPodCenu

@@ -233,7 +233,7 @@ Partial Public Class EditDoklad
             ' documents get this list, with the four transfer and postal forms removed.
             If TypeOf (EditObject) Is tDokladVE Or TypeOf (EditObject) Is tDokladOPF OrElse TypeOf (EditObject) Is tDokladPE Then
                 BindImageComboBoxEditEnum(pBImageComboBoxEditFormaUhrady, GetType(eFormaUhrady), "FormaUhrady", False)
-                pBImageComboBoxEditFormaUhrady.OdstranItem(eFormaUhrady.PrevodNaUcet, eFormaUhrady.SlovenskaPostaSPZuctovanim, eFormaUhrady.Postou, eFormaUhrady.RegistrovaneStvrdeniePoste)
+                pBImageComboBoxEditFormaUhrady.OdstranItem(eFormaUhrady.PP, eFormaUhrady.SlovenskaPostaSPZuctovanim, eFormaUhrady.Postou, eFormaUhrady.RegistrovaneStvrdeniePoste)
             End If
         End If
 
@@ -369,13 +369,13 @@ Partial Public Class EditDoklad
                     ' The movement classification list depends on the direction. Receipt documents
                     ' get VyplateneSumy entries and the others get PrijateSumy. Under the JU
                     ' licence, documents other than FS leave this picker unbound.
-                    Dim ZOcriteria As CriteriaOperator = CriteriaOperator.Parse($"{NameOf(tPohybCleneniePenaznyDennik.FieldsClass.PV)} = ?", If(Led.TpohPrijem, eJUPV.VyplateneSumy, eJUPV.PrijateSumy))
-                    BindXpoLookupView(pBLookUpEditUcet, NameOf(tPohybCleneniePenaznyDennik.FieldsClass.DruhPohybu), GetView(Of tPohybCleneniePenaznyDennik)(ZOcriteria, Nothing), "PohybClenenie!", New String() {NameOf(tPohybCleneniePenaznyDennik.FieldsClass.DruhPohybu), NameOf(tPohybCleneniePenaznyDennik.FieldsClass.NazovPohybu)}, 0)
+                    Dim ZOcriteria As CriteriaOperator = CriteriaOperator.Parse($"{NameOf(tPohybCleneniePenaznyDennik.PV)} = ?", If(Led.TpohPrijem, eJUPV.Výdaj, eJUPV.Príjem))
+                    BindXpoLookupView(pBLookUpEditUcet, NameOf(tPohybCleneniePenaznyDennik.DruhPohybu), GetView(Of tPohybCleneniePenaznyDennik)(ZOcriteria, Nothing), "PohybClenenie!", New String() {NameOf(tPohybCleneniePenaznyDennik.DruhPohybu), NameOf(tPohybCleneniePenaznyDennik.NazovPohybu)}, 0)
                 End If
             Else
                 ' Without the JU licence the same control binds analytic accounts instead, so its
                 ' field and columns differ by licence.
-                BindXpoLookupView(pBLookUpEditUcet, NameOf(tUcetAnalytika.FieldsClass.Ucet), GetView(Of tUcetAnalytika)(DataSpolfunEcoSun.DajCriteriaAnalytUcet(), Nothing), NameOf(tZmena.FieldsClass.Ucet) & "!", New String() {NameOf(tUcetAnalytika.FieldsClass.Ucet), NameOf(tUcetAnalytika.FieldsClass.Nazov)}, 0)
+                BindXpoLookupView(pBLookUpEditUcet, NameOf(tUcetAnalytika.FieldsClass.Ucet), GetView(Of tUcetAnalytika)(DataSpolfunEcoSun.DajCriteriaAnalytUcet(), Nothing), NameOf(tUcetAnalytika.Ucet) & "!", New String() {NameOf(tUcetAnalytika.FieldsClass.Ucet), NameOf(tUcetAnalytika.FieldsClass.Nazov)}, 0)
             End If
 
         End If
@@ -500,11 +500,11 @@ Partial Public Class EditDoklad
         End If
 
         'Organizacna jednotka
-        If Not Me.pBLookUpEditXpcOrgJednotka Is Nothing Then BindXpoLookupView(pBLookUpEditXpcOrgJednotka, NameOf(tOrganizacnaJednotka.FieldsClass.OrgJed), GetView(Of tOrganizacnaJednotka)(Nothing, Nothing), "Organizacia.OrganizacnaJednotka!", New String() {NameOf(tOrganizacnaJednotka.FieldsClass.OrgJed)}, 0)
+        If Not Me.pBLookUpEditXpcOrgJednotka Is Nothing Then BindXpoLookupView(pBLookUpEditXpcOrgJednotka, NameOf(tOrganizacnaJednotka.OrgJed), GetView(Of tOrganizacnaJednotka)(Nothing, Nothing), "Organizacia.OrganizacnaJednotka!", New String() {NameOf(tOrganizacnaJednotka.OrgJed)}, 0)
 
         'Nezobrazovat skagane doklady
         If Not pCheckNezobrazitSkener Is Nothing Then
-            BindXpoCheckEdit(pCheckNezobrazitSkener, NameOf(tDoklad.FieldsClass.NezobrazitVSkeneri))
+            BindXpoCheckEdit(pCheckNezobrazitSkener, NameOf(tDoklad.NezobrazitVSkeneri))
         End If
 
         If Not pbtnObjednavky Is Nothing Then
@@ -516,7 +516,7 @@ Partial Public Class EditDoklad
             If Not EditDokladFS Is Nothing Then
                 ' And does not short-circuit, so SkladovyDoklad() runs even when Cislo is already
                 ' non-zero. A number is assigned only when both conditions hold.
-                If EditDokladFS?.Cislo = 0 And SkladovyDoklad() Then EditDokladFS.SetCislo(EditDokladFS.Typ, eNastav.Vsetko)
+                If EditDokladFS?.Cislo = 0 And SkladovyDoklad() Then EditDokladFS.SetCislo(EditDokladFS.Typ, eNastav.Vsetky)
             End If
         End If
 

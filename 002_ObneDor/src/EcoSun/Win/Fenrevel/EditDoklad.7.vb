@@ -159,7 +159,7 @@ Partial Public Class EditDoklad
             Return False
         End If
 
-        If Led.StavImportu = eStavImportuDokladu.NoveImportovany Then 'Ak bol doklad novo importovany
+        If Led.StavImportu = eStavImportuDokladu.Importovany Then 'Ak bol doklad novo importovany
             Led.StavImportu = eStavImportuDokladu.NoveUpravenyPoImporte 'Nastav 20 - Nove zmeneny po importe
         End If
 
@@ -268,7 +268,7 @@ Partial Public Class EditDoklad
 
     Private Sub pBLookUpEditAdresaDorucenia_EditValueObjectChanged(sender As bLookUpEditBase, value As Fw.Data.XPObjectObneDor) Handles pBLookUpEditAdresaDorucenia.EditValueObjectChanged
         If value IsNot Nothing And value IsNot DBNull.Value Then
-            Dim ziskajPrevadzka As Object = value.GetMemberValue($"{NameOf(tOrganizacia.Prevadzka)}")
+            Dim ziskajPrevadzka As Object = value.GetMemberValue($"{NameOf(tAdresa.Prevadzka)}")
         End If
 
         InitPanelOsoba()

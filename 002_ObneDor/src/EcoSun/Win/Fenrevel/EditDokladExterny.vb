@@ -1179,7 +1179,7 @@ Partial Public Class EditDokladExterny
         If EditMod = EditMod.Zapis Then
             Dim Dostupne As NastavDefaultHodnotuEnum = MozemNastavitDefaultHodnoty()
             If Dostupne.HasFlag(NastavDefaultHodnotuEnum.Organizacia) Then
-                Dim Organizacia As tOrganizacia = EditUnitOfWork.FindObject(Of tOrganizacia)(New FunctionOperator(FunctionOperatorType.StartsWith, New OperandProperty("Nazov"), "_"))
+                Dim Organizacia As tOrganizacia = EditUnitOfWork.FindObject(Of tOrganizacia)(New FunctionOperator(FunctionOperatorType.StartsWith, New OperandProperty("Nazov"), New OperandValue("_")))
                 If Organizacia IsNot Nothing Then
                     pBSearchLookUpEditOrganizacia.EditValue = Organizacia.Oid
                 End If

@@ -39,7 +39,7 @@ Public Class EditDokladStlpce
     ''' Init properties
     ''' </summary>
     Private Sub InitProperties()
-        ltParDokladStlpce = EditUnitOfWork.FindObject(Of EcoSun.Data.tParDokladStlpce)(CriteriaOperator.Parse(EcoSun.Data.tParDokladStlpce.Fields.TypPohybu.PropertyName & " = ?", lDoklad.Tpoh))
+        ltParDokladStlpce = EditUnitOfWork.FindObject(Of EcoSun.Data.tParDokladStlpce)(CriteriaOperator.Parse(NameOf(EcoSun.Data.tParDokladStlpce.TypPohybu) & " = ?", lDoklad.Tpoh))
 
         ' With no settings row for the movement type, no lookup is bound and the title is left as
         ' it is. NastavViditelnost then skips too, so the labels keep their designer text.

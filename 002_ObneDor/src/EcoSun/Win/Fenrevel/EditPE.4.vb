@@ -169,7 +169,7 @@ Partial Public Class EditPE
                     .Saldo = sa,
                     .DruhDokladu = pokladna.VydajDruhDokladu,
                     .DruhPlatidla = eDruhPlatidla._0_BezPlatidla,
-                    .FormaUhrady = eFormaUhrady._10_Ine,
+                    .FormaUhrady = eFormaUhrady.Iná,
                     .ZauctUhr = False
                     }
         NastavCenoveVyrovnanie(p, rozdiel, pokladna)

@@ -95,7 +95,7 @@ Partial Public Class EditPol : Inherits _frmEditDetail
         If zakaznik Is Nothing Then Return
         ' Only reservations with a positive quantity, whose customer has the same CompanyRegNum,
         ' count.
-        If NakupySluzba.Nakupy(pol.SkladKarta).Any(Function(nakup) nakup.Mnozstvo > 0 AndAlso nakup.Odberatel IsNot Nothing AndAlso nakup.Odberatel.CompanyRegNum = zakaznik.CompanyRegNum) Then
+        If NakupySluzba.Nakupy(pol.SkladKarta).Any(Function(nakup) nakup.Mnozstvo > 0 AndAlso nakup.Odberatel IsNot Nothing AndAlso nakup.Odberatel.ICO = zakaznik.ICO) Then
             OtvorVyberNakupov(pol)
         End If
     End Sub
@@ -105,8 +105,8 @@ Partial Public Class EditPol : Inherits _frmEditDetail
         If fs IsNot Nothing AndAlso fs.Organizacia IsNot Nothing AndAlso NakupySluzba.Zapnute(fs.Uow) Then
             ' Reservations on the original card (OrigKarta) also count for the bulk offer.
             Dim polozky = fs.Polozky.OfType(Of tPolFS).Where(Function(pol) pol.SkladKarta IsNot Nothing AndAlso
-                    ((NakupySluzba.Nakupy(pol.SkladKarta).Any(Function(nakup) nakup.Mnozstvo > 0 AndAlso nakup.Odberatel.CompanyRegNum = fs.Organizacia.CompanyRegNum)) OrElse ' existuje nejaka rezervacia
-                    (pol.SkladKarta.OrigKarta IsNot Nothing AndAlso NakupySluzba.Nakupy(pol.SkladKarta.OrigKarta).Any(Function(nakup) nakup.Mnozstvo > 0 AndAlso nakup.Odberatel.CompanyRegNum = fs.Organizacia.CompanyRegNum)))
+                    ((NakupySluzba.Nakupy(pol.SkladKarta).Any(Function(nakup) nakup.Mnozstvo > 0 AndAlso nakup.Odberatel.ICO = fs.Organizacia.ICO)) OrElse ' existuje nejaka rezervacia
+                    (pol.SkladKarta.OrigKarta IsNot Nothing AndAlso NakupySluzba.Nakupy(pol.SkladKarta.OrigKarta).Any(Function(nakup) nakup.Mnozstvo > 0 AndAlso nakup.Odberatel.ICO = fs.Organizacia.ICO)))
                 ).ToList
             ' One question covers all items, then a selection dialog opens for each in turn.
             If polozky.Count > 0 AndAlso Info.Yn("Pridané položky majú zákaznícke rezervácie. Otvoriť ich výber?") Then

@@ -104,7 +104,7 @@ Partial Public Class EditPol
                 ' warehouse to the allowed ones.
                 lXPcSkladCollection.Criteria = CriteriaOperator.Or(lXPcSkladCollection.Criteria, CriteriaOperator.Parse("Oid = ?", Guid.Parse(ParentDoklad.Typ.SkladOid.ToString)))
             End If
-            Me.BindXpoLookup(Me.pbLookUpEditXpcSklad, "CisloNazov", lXPcSkladCollection, "", {"Cislo", "Nazov"}, Nothing, 0)
+            SpolFun.BindXpoLookup(Me.pbLookUpEditXpcSklad, "CisloNazov", lXPcSkladCollection, "", {"Cislo", "Nazov"}, Nothing, 0)
             ' Only ordinary documents remember the last warehouse; transfer and internal documents
             ' get a fixed warehouse below.
             If Not (ParentDoklad.Typ.JePrevod Or ParentDoklad.Typ.JeInternaObj) Then
@@ -268,7 +268,7 @@ Partial Public Class EditPol
         If Me.pbSearchLookUpEditZakazka IsNot Nothing Then
             Me.pbSearchLookUpEditZakazka.ParentObject = Me.EditObject
             pbSearchLookUpEditZakazka.VypniEditTlacitka = False
-            Dim zakazky As XPQuery(Of tPripad) = GetZakazkyWhere(GetQuery(Of tPripad)())
+            Dim zakazky As XPQuery(Of tPripad) = DataSpolfunEcoSun.GetZakazkyWhere(GetQuery(Of tPripad)())
             BindSearchLookUpEditLinq(Me.pbSearchLookUpEditZakazka, GetDisplayMemberPripad(AplikaciaData), zakazky, "Zakazka!", GetStlpcePripad(AplikaciaData), 350, 0)
             NastavKolekciuNaZakazke(EditPolozka.DokladFenrevel.Organizacia, pbSearchLookUpEditZakazka, EditPolozka.DokladFenrevel)
         End If

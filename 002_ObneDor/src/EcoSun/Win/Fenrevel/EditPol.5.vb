@@ -128,13 +128,13 @@ Partial Public Class EditPol
         ' A company that is not a VAT payer is treated as bezDph, whatever mode the document
         ' carries.
         If AplikaciaData.PlatcaDPH = False Then
-            p_eDphVypocet = eDphVypocet.bezDph
+            p_eDphVypocet = eDphVypocet.Nepočítať
         End If
 
         If pbCalcEditCena IsNot Nothing Then
 
             Select Case p_eDphVypocet
-                Case eDphVypocet.zCeny, eDphVypocet.bezDph, eDphVypocet.zCenyNepocitat, eDphVypocet.zCenyDphNepocitat
+                Case eDphVypocet.Zdola, eDphVypocet.Nepočítať, eDphVypocet.zCenyNepocitat, eDphVypocet.zCenyDphNepocitat
                     pbCalcEditCena.Properties.ReadOnly = False
                     pbCalcEditCena.TabStop = True
                 Case Else
@@ -150,7 +150,7 @@ Partial Public Class EditPol
             End Select
 
             If pbLookUpEditDph IsNot Nothing Then
-                If p_eDphVypocet = eDphVypocet.bezDph Then
+                If p_eDphVypocet = eDphVypocet.Nepočítať Then
                     pbLookUpEditDph.Properties.ReadOnly = True
                     pbLookUpEditDph.TabStop = False
                 Else
@@ -169,7 +169,7 @@ Partial Public Class EditPol
             ' DphVypocetVynutitZdola is set. With that flag the net price is the only price that
             ' can be entered.
             Select Case p_eDphVypocet
-                Case eDphVypocet.zCenyDPH, eDphVypocet.zCenyNepocitat, eDphVypocet.zCenyDphNepocitat
+                Case eDphVypocet.Zhora, eDphVypocet.zCenyNepocitat, eDphVypocet.zCenyDphNepocitat
                     'ZoSumyDPHNepocitat sem nedavam
 
                     '.zCenyDphNepocitat - v tomto hodnote je dovolene
@@ -210,7 +210,7 @@ Partial Public Class EditPol
             ' DphVypocetVynutitZdola, and they round with ZaokruhlenieCienCM instead of
             ' ZaokruhlenieCien.
             Select Case p_eDphVypocet
-                Case eDphVypocet.zCeny, eDphVypocet.bezDph, eDphVypocet.zCenyNepocitat, eDphVypocet.zCenyDphNepocitat
+                Case eDphVypocet.Zdola, eDphVypocet.Nepočítať, eDphVypocet.zCenyNepocitat, eDphVypocet.zCenyDphNepocitat
                     pbCalcEditCenaZah.Properties.ReadOnly = False
                     pbCalcEditCenaZah.TabStop = True
                 Case Else
@@ -225,7 +225,7 @@ Partial Public Class EditPol
         If pbCalcEditCenaDPHZah IsNot Nothing Then
 
             Select Case p_eDphVypocet
-                Case eDphVypocet.zCenyDPH, eDphVypocet.zCenyNepocitat, eDphVypocet.zCenyDphNepocitat
+                Case eDphVypocet.Zhora, eDphVypocet.zCenyNepocitat, eDphVypocet.zCenyDphNepocitat
                     'ZoSumyDPHNepocitat sem nedavam
 
                     pbCalcEditCenaDPHZah.Properties.ReadOnly = False
@@ -322,7 +322,7 @@ Partial Public Class EditPol
             ' zCeny selects the net price field and every other mode selects the price with VAT.
             ' The foreign currency field is used instead when the document is entered in foreign
             ' currency.
-            If ParentDoklad.DphVypocet = eDphVypocet.zCeny Then
+            If ParentDoklad.DphVypocet = eDphVypocet.Zdola Then
                 If CType(EditPolozka.DokladFenrevel, tDokladFenrevelShop).ZadavatVCudzejMene Then
                     _AktivnyEditCeny = pbCalcEditCenaZah
                 Else
@@ -511,7 +511,7 @@ Partial Public Class EditPol
         If pbLookUpEditDph IsNot Nothing Then
             ' Decided by the document's VAT mode alone. A non-payer is hidden separately in
             ' NastavCeny.
-            If ParentDoklad.DphVypocet = eDphVypocet.bezDph Then
+            If ParentDoklad.DphVypocet = eDphVypocet.Nepočítať Then
                 If pLayDph IsNot Nothing Then pLayDph.Visibility = LayoutVisibility.Never
                 If pLayCenaDph IsNot Nothing Then pLayCenaDph.Visibility = LayoutVisibility.Never
             Else
@@ -522,7 +522,7 @@ Partial Public Class EditPol
 
         If CType(ParentDoklad, tDokladFenrevelShop).CudziaMena Then
             If pLayCenaZahDph IsNot Nothing Then
-                If ParentDoklad.DphVypocet = eDphVypocet.bezDph Then
+                If ParentDoklad.DphVypocet = eDphVypocet.Nepočítať Then
                     pLayCenaZahDph.Visibility = LayoutVisibility.Never
 
                 Else

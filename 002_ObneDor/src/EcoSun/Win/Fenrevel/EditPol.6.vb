@@ -94,7 +94,7 @@ Partial Public Class EditPol
 					' An unbound warehouse takes price 1 from the stock card, other warehouses
 					' from the catalogue; the field is display only.
 					If EditPolozka.SkladKarta.Sklad.Neviazany Then
-						pbCalcEditPC1.EditValue = EditPolozka.SkladKarta.CenaBezDph1Neviazana
+						pbCalcEditPC1.EditValue = EditPolozka.SkladKarta.CenaBezDph1
 					Else
 						pbCalcEditPC1.EditValue = EditPolozka.Katalog.CenaBezDph1
 					End If
@@ -142,7 +142,7 @@ Partial Public Class EditPol
 
 			' A price from the price list gets the discount switched off automatically, but only
 			' for new lines; existing lines keep their setting.
-			If EditPolozka.PovodCeny = ePovodCeny.ZCennika Then
+			If EditPolozka.PovodCeny = ePovodCeny.Ind_Cenník Then
 				jevidno = True
 				doplnok = " (Cena z IC)"
 				If EditMod = Fw.Win.EditMod.eNew Then
@@ -266,7 +266,7 @@ Partial Public Class EditPol
 				'Pre Neviazane sklady sa vypisuje cena zo skladovej karty. Pre ostatne sklady cena z katalogu
 				If TypeOf Me Is EditPolPE Then
 					If VybranySklad?.Neviazany Then
-						pbLabelInfo.Text = If(pol?.Katalog IsNot Nothing, "Cena 1 s DPH:  " & pol.SkladKarta.CenaDph1Neviazana.ToString("n2") & " €", String.Empty)
+						pbLabelInfo.Text = If(pol?.Katalog IsNot Nothing, "Cena 1 s DPH:  " & pol.SkladKarta.CenaDph1.ToString("n2") & " €", String.Empty)
 					Else
 						pbLabelInfo.Text = If(pol?.Katalog IsNot Nothing, "Cena 1 s DPH: " & pol.Katalog.CenaDph1.ToString() & " €", String.Empty)
 					End If

@@ -49,12 +49,12 @@ Partial Public Class EditPol
         ' as "3: 12.00 (10.00)", separators per current culture.
         Dim stavy = From x In New XPQuery(Of tKarta)(polozka.Uow)
                     Where x.Katalog.Oid = polozka.SkladKarta.Katalog.Oid AndAlso x.Oid <> polozka.SkladKarta.Oid AndAlso (x.Stav > 0 OrElse x.DisponibilnyStav > 0)
-                    Select x.Sklad.Cislo, x.Stav, x.DisponibilnyStav
+                    Select x.Sklad.Cislo, StavKarty = x.Stav, x.DisponibilnyStav
                     Order By Cislo
 
         For Each k In stavy
           If TypeOf (Me) Is EditPolVE OrElse TypeOf (Me) Is EditPolODPFV Then
-            stav = k.Stav
+            stav = k.StavKarty
             dispStav = k.DisponibilnyStav
             pBLabelControlStavy.Text &= k.Cislo.ToString() & ": " & stav.ToString("N2") & " (" & dispStav.ToString("N2") & ")" & vbCrLf
             pBLabelControlStavy.Appearance.Options.UseForeColor = False

@@ -94,7 +94,7 @@ Partial Class EditPol
             Return
         End If
 
-        If AplikaciaDataEcoSun.DajViditelnost("FenrevelModulyVarianty") AndAlso AplikaciaDataEcoSun.Nastavenia.GlobalOasis.VariantyTypZobrazenia = eVariantyTypZobrazenia.PouzietSumarnuKartu Then
+        If AplikaciaDataEcoSun.DajViditelnost("FenrevelModulyVarianty") AndAlso AplikaciaDataEcoSun.Nastavenia.GlobalOasis.VariantyTypZobrazenia = eVariantyTypZobrazenia.Sumarne Then
             PonukniVariantySumarnejKarty()
         End If
     End Sub

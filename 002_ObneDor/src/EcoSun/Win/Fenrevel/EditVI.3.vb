@@ -96,7 +96,7 @@ Partial Public Class EditVI
         If ltyp Then
             If ltyp = eKreditObmedzenie.ObmedzenieCiastocne Or ltyp = eKreditObmedzenie.KoniecPlatnosti Then
                 BSearchLookUpEditZakazka1.ForeColor = Color.Red
-            ElseIf ltyp = eKreditObmedzenie.Upozornenie Then
+            ElseIf ltyp = eKreditObmedzenie.UpozorniPriVystaveni Then
                 BSearchLookUpEditZakazka1.ForeColor = Color.Blue
             End If
             If SimpleLabelSumaPoSplatnosti?.AppearanceItemCaption?.Options IsNot Nothing Then

@@ -44,7 +44,7 @@ Friend Module tPolExtensions
         Dim cena As Decimal = ret / mnozstvo
         ' With the "Hore" VAT method the price including VAT is set; otherwise the price without
         ' VAT is set.
-        If pol.DokladFenrevel.DphVypocet = eDphVypocet.Hore Then
+        If pol.DokladFenrevel.DphVypocet = eDphVypocet.Zhora Then
             If CType(pol.DokladFenrevel, tDokladFenrevelShop).ZadavatVCudzejMene Then
                 pol.CmCenaDph = cena
             Else
@@ -91,7 +91,7 @@ Friend Module tPolExtensions
             ' Rounding is suspended so the multiplied price is stored as calculated.
             Dim save = pol.Nezaokruhlovat
             pol.Nezaokruhlovat = True
-            If pol.DokladFenrevel.DphVypocet = eDphVypocet.Hore Then
+            If pol.DokladFenrevel.DphVypocet = eDphVypocet.Zhora Then
                 If CType(pol.DokladFenrevel, tDokladFenrevelShop).ZadavatVCudzejMene Then
                     pol.CmCenaDph = pol.CmCenaDph * ((100 + ret) / 100)
                 Else

@@ -274,7 +274,7 @@ Public Class uPanelGridPI
         SubGenerAutoPredkontacii()
     End Sub
     Public Sub SubGenerAutoPredkontacii()
-        spolfunOaSis.SubGAPredkontacii(oAplikaciaWin, Data.eTpoh.oDagenerAutoPredkontUCTOVANIEPI)
+        spolfunOaSis.SubGAPredkontacii(oAplikaciaWin, EcoSun.Data.eTpoh.oDagenerAutoPredkontUCTOVANIEPI)
         Me.RefreshGrid()
     End Sub
     Private Sub BarButtonItemVyraditZoSkladu_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemVyraditZoSkladu.ItemClick

@@ -46,7 +46,7 @@ Partial Public Class uPanelGridPe
                             Dim cennikPol As tCennikPolozka = uowNovy.FindObject(Of tCennikPolozka)(DevExpress.Data.Filtering.CriteriaOperator.Parse("Katalog.Oid = ? AND Cennik.Oid = ?", polVE.Katalog.Oid, cennikOrganiz.Cennik.Oid))
                             If cennikPol IsNot Nothing Then
                                 ' Validity is compared by date only and both ends are inclusive.
-                                If cennikOrganiz.Cennik.Platnost = tCennik.ePlatnost.Neobmedzene OrElse (cennikOrganiz.Cennik.Platnost = tCennik.ePlatnost.NaObdobieOd_DO AndAlso
+                                If cennikOrganiz.Cennik.Platnost = tCennik.ePlatnost.Platný OrElse (cennikOrganiz.Cennik.Platnost = tCennik.ePlatnost.Platný_Od_Do AndAlso
                                                                                                         cennikOrganiz.Cennik.DatumOd.Date <= polVE.DatumDanPln.Date AndAlso cennikOrganiz.Cennik.DatumDo.Date >= polVE.DatumDanPln.Date) Then
                                     'vrátime
                                     priradkaCennik = cennikPol.CenaBezDph

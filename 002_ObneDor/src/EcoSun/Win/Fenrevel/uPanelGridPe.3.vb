@@ -379,7 +379,7 @@ Partial Public Class uPanelGridPe
             If vysporiadatPF Then
                 uPanelGridObjednavkyFS.VysporiadatUhradyPF(CType(EditDoklad, tDokladPEVE), oAplikaciaWin, Me.ParentForm, False)
             Else
-                uPanelGridSaldo.UhraduSaldo(CoRobit, oAplikaciaWin, EditDoklad, Me.ObjectType)
+                uPanelGridSaldo.UhraduSaldo(CoRobit, oAplikaciaWin, EditDoklad, Me.ObjectType, Nothing)
             End If
             ' The balance is reloaded before the row refresh, otherwise the grid would show the
             ' balance from before the payment. Saldo may be Nothing.

@@ -40,15 +40,15 @@ Partial Public Class uPanelGridPe
         log.WriteLine($"--- Start: {Now}")
         popis = "Hľadanie chýbajúcich väzieb medzi OBJ/DL"
         log.WriteLine(popis)
-        ProgressBarInit(popis, pocet)
+        AplikaciaWin.ProgressBarInit(popis, pocet)
         For Each doklad In cislaDoklad
           idx += 1
           Dim d = uow.FindObjectByOid(Of Data.tDokladPE)(doklad, False)
           If d IsNot Nothing Then
             popis = $"{idx}/{pocet} Doklad {d.Cislo}"
             log.WriteLine(popis)
-            If ProgressBarUpdate(popis, idx) Then
-              Call ProgressBarClose()
+            If AplikaciaWin.ProgressBarUpdate(popis, idx) Then
+              Call AplikaciaWin.ProgressBarClose()
               log.WriteLine("Zrušený proggresbar (hľadanie)")
               OpravaVaziebObjDl_UzavriLog(log)
               Return
@@ -56,7 +56,7 @@ Partial Public Class uPanelGridPe
 
             'Array zoskupení Pol.OPF a jej pôvodného objemu DL
             Dim grupy = (From pol As Data.tPolFS In d.Polozky
-                         Group By pol.CharakterPolozky, pol.TuzSamozdanenie, pol.Zapozicka, pol.Vyradena,
+                         Group By pol.CharakterPolozky, pol.TuzSamozdanennie, pol.Zapozicka, pol.Vyradena,
                                   pol.CisloPovodnejFA, pol.Koeficient, pol.Nazov, pol.VariantKatalogOid,
                                   pol.VyrobokOid, pol.SkladKarta, pol.Katalog, pol.ZbernyDL,
                                   pol.CenaBezDphCennik, pol.CmCenaBezDph, pol.CenaBezDph, pol.DphSadzba,
@@ -90,7 +90,7 @@ Partial Public Class uPanelGridPe
 
           End If
         Next
-        Call ProgressBarClose()
+        Call AplikaciaWin.ProgressBarClose()
 
         If hladata.Count = 0 Then
           Call Info.Oznam(
@@ -115,13 +115,13 @@ Partial Public Class uPanelGridPe
           '---------------------------
           idx = 0
           pocet = hladata.Count
-          ProgressBarInit("Oprava chýbajúcich väzieb", pocet)
+          AplikaciaWin.ProgressBarInit("Oprava chýbajúcich väzieb", pocet)
           For Each polOpf In hladata
             idx += 1
             popis = $"{idx}/{pocet} - {polOpf.Key.DokladPE?.Cislo}"
             log.WriteLine(popis)
             ' A cancel here still writes the log, so the file records how far the repair got.
-            If ProgressBarUpdate(popis, idx) Then
+            If AplikaciaWin.ProgressBarUpdate(popis, idx) Then
               log.WriteLine("Zrušený proggresbar (oprava)")
               OpravaVaziebObjDl_UzavriLog(log)
               Return
@@ -136,18 +136,18 @@ Partial Public Class uPanelGridPe
             Next
 
           Next
-          Call ProgressBarClose()
+          Call AplikaciaWin.ProgressBarClose()
           popis = "Ukladám zmeny..."
           log.WriteLine(popis)
           ' Setting the bar to 9 of 10 only keeps it visible while the commit runs.
-          ProgressBarInit(popis, 10)
-          ProgressBarUpdate("", 9)
+          AplikaciaWin.ProgressBarInit(popis, 10)
+          AplikaciaWin.ProgressBarUpdate("", 9)
           ' This is the single commit for all repairs. Cancelling during the repair loop returns
           ' before it, so nothing is saved when the unit of work is disposed.
           uow.CommitChanges()
 
           OpravaVaziebObjDl_UzavriLog(log)
-          Call ProgressBarClose()
+          Call AplikaciaWin.ProgressBarClose()
 
           ' Runs the whole scan again after saving, so the overview shows the repaired state. It
           ' stops once no group needs repair, or when the user declines or cancels.

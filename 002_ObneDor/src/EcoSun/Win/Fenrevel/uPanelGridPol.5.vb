@@ -346,7 +346,7 @@ Partial Public Class uPanelGridPol
             If ADE.SpolocneAppData.Alnovel AndAlso TypeOf lEditPol Is EditPolPE Then
 
 
-                Dim lHS As tDokladHospodarskaStrana = lEditPol?.ParentDoklad?.Typ?.HS
+                Dim lHS As tHS = lEditPol?.ParentDoklad?.Typ?.HS
                 If lHS IsNot Nothing Then
                     Dim lSklad = Uow.Query(Of tSklad)().Where(Function(s) s.HS.Oid = lHS.Oid).Select(Function(s) s).FirstOrDefault
                     lEditPol.pbLookUpEditXpcSklad.HodnotaAutomatickyPamatat = False
@@ -599,7 +599,7 @@ Partial Public Class uPanelGridPol
     End Sub
 
     Private Sub BarButtonItemAktCienDefault_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemAktCienDefault.ItemClick
-        AktualizujCeny(eCenoveHladiny.Default)
+        AktualizujCeny(eCenoveHladiny.Žiadna_cena)
     End Sub
 End Class
 End Namespace

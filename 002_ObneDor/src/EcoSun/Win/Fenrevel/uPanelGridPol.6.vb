@@ -572,7 +572,7 @@ Namespace EcoSun.Win.Fenrevel
             End If
 
             Dim lTypEAN As TerminalEan.eTyp = TerminalEan.VratTyp(oAplikaciaWin)
-            If lTypEAN = TerminalEan.eTyp.nedefinovane Then
+            If lTypEAN = TerminalEan.eTyp.Nedefinovany Then
                 Info.Zakaz("Import položiek z prenosného terminálu nie je možný!", "Nie je definovaný typ prenosného terminálu!")
                 Exit Sub
             End If
@@ -583,7 +583,7 @@ Namespace EcoSun.Win.Fenrevel
                     oTerminalEan = New TerminalEanBrinotiaHT682(oAplikaciaWin)
                 Case TerminalEan.eTyp.BrinotiaHT630
                     oTerminalEan = New TerminalEanBrinotiaHT630(oAplikaciaWin)
-                Case TerminalEan.eTyp.DorraTix
+                Case TerminalEan.eTyp.AndroidDorraTix
                     oTerminalEan = New TerminalEanAndroidDorraTix(oAplikaciaWin)
                 ' A terminal type without an implementation here returns without a message. A new
                 ' terminal type needs its own Case.

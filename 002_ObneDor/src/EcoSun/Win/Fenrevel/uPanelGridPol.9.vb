@@ -67,7 +67,7 @@ Partial Public Class uPanelGridPol
                     novaNeskladovaPolozka.DphSadzba = oPolozkaNaFaktureZapasu.DphSadzba
                     novaNeskladovaPolozka.ColnySadzobnikPolozky = oPolozkaNaFaktureZapasu.Katalog.ColnySadzobnik
                     novaNeskladovaPolozka.DphPlnenie = oPolozkaNaFaktureZapasu.DphPlnenie
-                    novaNeskladovaPolozka.TuzSamozdanenie = oPolozkaNaFaktureZapasu.TuzSamozdanenie
+                    novaNeskladovaPolozka.TuzSamozdanennie = oPolozkaNaFaktureZapasu.TuzSamozdanennie
 
                     zoznamPripocitanychCien.Add(novaNeskladovaPolozka)
                 End If

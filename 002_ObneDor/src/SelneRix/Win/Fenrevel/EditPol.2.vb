@@ -276,7 +276,7 @@ Partial Public Class EditPol
             Dim aktualnaCena As String = EditPolozka.DokladFenrevel.AktualnaCenaPol()
 
             Dim zaokruhlovanie As Integer = CInt(AplikaciaDataSelneRix.Nastavenia.GlobalOasis.ZaokruhleniePredajnychCien)
-            Dim zlavnenaCena As Decimal = VypocitajZlavuNaCene(EditPolozka.GetMemberValue(aktualnaCena), CType(EditPolozka.DokladFenrevel, tDokladFenrevelShop).Organizacia.OdberatelskaZlava, zaokruhlovanie)
+            Dim zlavnenaCena As Decimal = PrepoctyOasis.VypocitajZlavuNaCene(EditPolozka.GetMemberValue(aktualnaCena), CType(EditPolozka.DokladFenrevel, tDokladFenrevelShop).Organizacia.OdberatelskaZlava, zaokruhlovanie)
 
             EditPolozka.SetMemberValue(aktualnaCena, zlavnenaCena)
             ' Sets the flag on both the document and the item, so neither gets discounted again.

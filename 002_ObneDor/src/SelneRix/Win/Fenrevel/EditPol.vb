@@ -412,9 +412,9 @@ Partial Public Class EditPol
                     ' others against the catalogue. A non-stock card with a zero price is skipped
                     ' unless its markup is nonzero. A price of 10 with a purchase price of 10
                     ' gives margin 0 and is rejected.
-                    If lkarta.Sklad.Neviazany AndAlso (Not (lkarta.Neskladova AndAlso lkarta.CenaBezDph1Neviazana = 0) OrElse lkarta.Prirazka1Neviazana <> 0) Then
+                    If lkarta.Sklad.Neviazany AndAlso (Not (lkarta.Neskladova AndAlso lkarta.CenaBezDph1 = 0) OrElse lkarta.Prirazka1 <> 0) Then
 
-                        If Not (lkarta.CenaBezDph1Neviazana - lkarta.CenaNakupBezDphNeviazana > 0) Then
+                        If Not (lkarta.CenaBezDph1 - lkarta.CenaNakupBezDph > 0) Then
                             Info.Vystraha("Nulová alebo záporná marža1!")
                             Return False
                         End If
@@ -465,10 +465,10 @@ Partial Public Class EditPol
         End If
 
         ' karta je platna ?
-        If lkarta.PlatnostKarty = ePlatnostKarty.Neplatna_01 Then
+        If lkarta.PlatnostKarty = ePlatnostKarty.NeplatnaKarta Then
             If ZobrazovatHlasky Then Info.Vystraha("Karta je neplatná!")
             lVysledok = False
-        ElseIf lkarta.PlatnostKarty = ePlatnostKarty.PlatnaAzPoVypredani Then
+        ElseIf lkarta.PlatnostKarty = ePlatnostKarty.NeplatnaPoVypredani Then
             If EditPolozka.DokladFenrevel.Tpoh = 400 Or EditPolozka.DokladFenrevel.Tpoh = 200 Or EditPolozka.DokladFenrevel.Tpoh = 250 Or EditPolozka.DokladFenrevel.Tpoh = 500 Or EditPolozka.DokladFenrevel.Tpoh = 600 Then
                 If Not lkarta.Stav > 0 Then
                     If ZobrazovatHlasky Then Info.Vystraha("Karta je neplatná po vypredaní zásob!")

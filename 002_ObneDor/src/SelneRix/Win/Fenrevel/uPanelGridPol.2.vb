@@ -152,11 +152,11 @@ Partial Public Class uPanelGridPol
       ' Non-commodity lines are grouped by customs code. Only for tDokladPE does the projection
       ' carry VAT supply and self-assessment, which are read just for that type below.
       projekciaIDNazovZatriedenie = dokladTypu90.PolozkyBase.Cast(Of tPol).Where(Function(polDok) polDok.SkladKarta.Typ <> eTypKarty.Komodita) _
-        .GroupBy(Function(polDok) CType(polDok, tPolFS).ColnySadzobnikPolozky.ColnyKod) _
+        .GroupBy(Function(polDok) CType(polDok, tPolFS).ColnySadzobnikPolozky.Kod) _
         .Select(Function(g1) New With {.ColnyKod = g1.Key, .ColnySadzobnik = CType(g1.First, tPolFS).ColnySadzobnikPolozky, .SpoluBezDPH = g1.Sum(Function(gGrouping) gGrouping.SpoluBezDPH), .Dphsadzba = g1.First.DphSadzba, .ZoznamPol = g1.Select(Function(p) p).ToList, .DphPercento = g1.First.DphSadzba.Percento, .DphPlnenie = g1.First.DphPlnenie, .Samozdanenie = g1.First.TuzSamozdanenie}).ToList
     Else
       projekciaIDNazovZatriedenie = dokladTypu90.PolozkyBase.Cast(Of tPol).Where(Function(polDok) polDok.SkladKarta.Typ <> eTypKarty.Komodita) _
-        .GroupBy(Function(polDok) CType(polDok, tPolFS).ColnySadzobnikPolozky.ColnyKod) _
+        .GroupBy(Function(polDok) CType(polDok, tPolFS).ColnySadzobnikPolozky.Kod) _
         .Select(Function(g1) New With {.ColnyKod = g1.Key, .ColnySadzobnik = CType(g1.First, tPolFS).ColnySadzobnikPolozky, .SpoluBezDPH = g1.Sum(Function(gGrouping) gGrouping.SpoluBezDPH), .Dphsadzba = g1.First.DphSadzba, .ZoznamPol = g1.Select(Function(p) p).ToList, .DphPercento = g1.First.DphSadzba.Percento}).ToList
     End If
 
@@ -199,7 +199,7 @@ Partial Public Class uPanelGridPol
         End If
         donekonecnaSumaNovychPolozek += polNovych.CenaBezDph * polNovych.Prijem_mj
         polNovych.DphPlnenie = item.DphPlnenie
-        polNovych.TuzSamozdanenie = item.Samozdanenie
+        polNovych.TuzSamozdanennie = item.Samozdanenie
       End If
     Next
 

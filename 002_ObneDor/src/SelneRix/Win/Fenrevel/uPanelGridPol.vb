@@ -205,7 +205,7 @@ Partial Public Class uPanelGridPol
     Private Sub BarButtonItemHromZmenCenaBezDPH_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemHromZmenCenaBezDPH.ItemClick
         If FocusedObject Is Nothing Then Exit Sub
         ' A bulk change of the net price is blocked when prices are calculated from gross.
-        If EditDoklad.DphVypocet = eDphVypocet.Ceny_S_DPH Then
+        If EditDoklad.DphVypocet = eDphVypocet.Zhora Then
             Info.Zakaz("Funkcia nie je prístupná pre nastavenie výpočtu cien zhora")
         Else
             HromadZmenaPol(eRezimHzPol.CenaBezDPH)
