@@ -1273,4 +1273,5 @@ Public Enum eTpoh
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Vydaj_zo_sarze")> Vydaj_zo_sarze = 932
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Claney_pohyb")> Claney_pohyb = 933
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("FA_Vydana")> FA_Vydana = 934
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("oDagenerAutoPredkontUCTOVANIEPI")> oDagenerAutoPredkontUCTOVANIEPI = 935
 End Enum

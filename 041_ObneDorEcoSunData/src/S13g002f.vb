@@ -1,4 +1,5 @@
 ' s13g002f: members of the other data version that 002's document windows (issue 23) name; derived ones are aliases.
+Imports System.ComponentModel
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Data
 
@@ -68,3 +69,17 @@ Partial Public Class tKartaStavNakup
         End Get
     End Property
 End Class
+
+Partial Public Class tPol
+    ''' <summary>The other version's spelling of TuzSamozdanennie (domestic reverse charge); not a column of its own.</summary>
+    <NonPersistent, System.ComponentModel.Browsable(False)>
+    Public Property TuzSamozdanenie As Boolean
+        Get
+            Return TuzSamozdanennie
+        End Get
+        Set(value As Boolean)
+            TuzSamozdanennie = value
+        End Set
+    End Property
+End Class
+

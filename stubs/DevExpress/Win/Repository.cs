@@ -139,7 +139,7 @@ namespace DevExpress.XtraEditors.Repository
     public partial class RepositoryItemTextEdit : RepositoryItem
     {
         public Mask.MaskProperties Mask { get; } = new Mask.MaskProperties();
-        public Mask.MaskSettings MaskSettings { get; } = new Mask.MaskSettings();
+        public Mask.MaskSettings MaskSettings { get; } = new DevExpress.Data.Mask.Internal.MaskSettings<Mask.MaskType>();
         public bool UseMaskAsDisplayFormat { get => Mask.UseMaskAsDisplayFormat; set => Mask.UseMaskAsDisplayFormat = value; }
         public char PasswordChar { get; set; }
         public bool UseSystemPasswordChar { get; set; }

@@ -153,7 +153,7 @@ Namespace EcoSun.Win.Fenrevel
 
                 ' A number is assigned only while Parameter7 is empty, so changing the card again
                 ' or losing focus keeps the first number.
-                If EditObjekt.GetMemberValue(NameOf(tPolOPF.Parameter7)) Is Nothing Then EditObjekt.SetMemberValue(NameOf(tPolOPF.Parameter7), GetLastNumberForPrefix(EditObjekt.Uow, DirectCast(EditObjekt, tPol).Katalog.KartaSkupina.VyrobokMaska & RocneRok, 4))
+                If EditObjekt.GetMemberValue("Parameter7") Is Nothing Then EditObjekt.SetMemberValue("Parameter7", GetLastNumberForPrefix(EditObjekt.Uow, DirectCast(EditObjekt, tPol).Katalog.KartaSkupina.VyrobokMaska & RocneRok, 4))
             End If
 
             Dim filter As DevExpress.Data.Filtering.CriteriaOperator

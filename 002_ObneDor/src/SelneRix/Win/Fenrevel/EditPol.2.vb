@@ -280,7 +280,7 @@ Partial Public Class EditPol
 
             EditPolozka.SetMemberValue(aktualnaCena, zlavnenaCena)
             ' Sets the flag on both the document and the item, so neither gets discounted again.
-            CType(EditPolozka.DokladFenrevel, tDokladFenrevelShop).MaZlavy = True
+            EditPolozka.DokladFenrevel.MaZlavy = True
             CType(EditPolozka, tPol).MaZlavy = True
         End If
     End Sub

@@ -57,7 +57,7 @@ Partial Public Class EditPol
             wfKarta.UPanelGridKarta.DC_Postfix += "KS"
         End If
         ' DirectCast throws InvalidCastException unless ParentDoklad is an XpoSelneRixObdobie.
-        wfKarta.UPanelGridKarta.ObdobiePreROT = DirectCast(ParentDoklad, XpoSelneRixObdobie).ObdobieMesiac
+        wfKarta.UPanelGridKarta.ObdobiePreROT = DirectCast(ParentDoklad, XpoEcoSunObdobie).ObdobieMesiac
         wfKarta.UPanelGridKarta.RezimInventuraSoStavmi = pInventuraSoStavmi
         ' Exceptions from the dialog are swallowed. lVysledokDialogu then keeps its default
         ' DialogResult.None, so no multi-selected cards are collected.
