@@ -24,3 +24,25 @@ namespace DevExpress.Data.Mask.Internal
     /// one of these, so the cast holds.</summary>
     public class MaskSettings<TMaskType> : DevExpress.XtraEditors.Mask.MaskSettings { }
 }
+
+namespace DevExpress.XtraBars.Controls
+{
+    /// <summary>The control a bar is drawn in. The stand-in draws a bar as its ToolStrip; this passes Enabled and Visible on
+    /// to it (002's EditDoklad disables the items panel's bar so).</summary>
+    public class CustomBarControl
+    {
+        readonly Bar bar;
+        internal CustomBarControl(Bar bar) { this.bar = bar; }
+        public bool Enabled { get => bar.Strip?.Enabled ?? true; set { if (bar.Strip != null) bar.Strip.Enabled = value; } }
+        public bool Visible { get => bar.Visible; set => bar.Visible = value; }
+    }
+}
+
+namespace DevExpress.XtraBars
+{
+    public partial class Bar
+    {
+        /// <summary>The bar's control; null while the bar is not yet shown (no strip made).</summary>
+        public Controls.CustomBarControl GetBarControl() => Strip == null ? null : new Controls.CustomBarControl(this);
+    }
+}
