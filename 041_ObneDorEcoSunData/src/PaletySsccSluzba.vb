@@ -12,6 +12,7 @@ Public NotInheritable Class PaletySsccSluzba
         <System.ComponentModel.Browsable(False)> OdlozeneObaly = 10
         <System.ComponentModel.Browsable(False)> OdlozeneVyrobky = 11
         <System.ComponentModel.Browsable(False)> KeepSync = 12
+        <System.ComponentModel.Browsable(False)> ObsahujeObalyBezZdroja = 13
     End Enum
 
     Private Sub New()

@@ -231,13 +231,13 @@ Public Class EditDlPaleta
             Dim r As PaletySsccSluzba.eRezimPaliet = PaletySsccSluzba.RezimPaliet(Me.Paleta.Doklad, Me.Paleta)
             ' For an existing or already saved pallet, the general mode is narrowed by whether
             ' this pallet has a source item.
-            If r = PaletySsccSluzba.eRezimPaliet.ObsahujePalety AndAlso (Me.EditMod <> EditMod.None OrElse Me.PaletaUlozena) Then
-                r = If(Me.Paleta.ZdrojObalPolozka Is Nothing, PaletySsccSluzba.eRezimPaliet.IbaEtiketaPalety, PaletySsccSluzba.eRezimPaliet.ObsahujePreObalZdrojovehoTovaru)
+            If r = PaletySsccSluzba.eRezimPaliet.Zmiesany AndAlso (Me.EditMod <> EditMod.None OrElse Me.PaletaUlozena) Then
+                r = If(Me.Paleta.ZdrojObalPolozka Is Nothing, PaletySsccSluzba.eRezimPaliet.IbaEtikety, PaletySsccSluzba.eRezimPaliet.ObalyNaDoklade)
             End If
-            If r = PaletySsccSluzba.eRezimPaliet.IbaEtiketaPalety Then Me.BCheckEditNepridavatObaly.Checked = True
-            If r = PaletySsccSluzba.eRezimPaliet.ObsahujePreObalZdrojovehoTovaru Then Me.BCheckEditNepridavatObaly.Checked = False
+            If r = PaletySsccSluzba.eRezimPaliet.IbaEtikety Then Me.BCheckEditNepridavatObaly.Checked = True
+            If r = PaletySsccSluzba.eRezimPaliet.ObalyNaDoklade Then Me.BCheckEditNepridavatObaly.Checked = False
 
-            Dim ro As Boolean = r <> PaletySsccSluzba.eRezimPaliet.ObsahujePalety OrElse Me.EditMod = EditMod.Browse
+            Dim ro As Boolean = r <> PaletySsccSluzba.eRezimPaliet.Zmiesany OrElse Me.EditMod = EditMod.Browse
             Me.BCheckEditNepridavatObaly.Properties.ReadOnly = ro
             Me.BCheckEditNepridavatObaly.Properties.Appearance.ForeColor = If(ro, SystemColors.GrayText, SystemColors.ControlText)
             Me.BCheckEditNepridavatObaly.ToolTip = PaletySsccSluzba.PopisRezimuPaliet(r)
