@@ -64,7 +64,7 @@ Public Class MoznostDodaniaTovaruOD
             For Each vysObj As tPolOPF In lPol.Where(Function(x) CType(x, tPol).SkladKarta.Oid.Equals(CType(Polozka, tPol).SkladKarta.Oid))
                 Dim NovyDoklad As New Data.Fenrevel.tMoznostDodaniaTovaruOD(Uow) With {.Doklad = pr}
                 NovyDoklad.Dodane = Polozka.Prijem
-                NovyDoklad.Objednavka = vysObj.DokladODPFV
+                NovyDoklad.Order = vysObj.DokladODPFV
                 ' Quantity still undelivered, e.g. 10 ordered and 4 delivered gives 6.
                 NovyDoklad.Objednane = vysObj.Vydaj - vysObj.Dodane
                 NovyDoklad.Karta = vysObj.SkladKarta
