@@ -24,11 +24,11 @@ Public Class EditPolInv
 
     Protected Overrides Sub InitHladanie()
         MyBase.InitHladanie()
-        Hladanie1 = Nastavenia.UzivatelOasis.HladanieOdbyt1
-        Hladanie2 = Nastavenia.UzivatelOasis.HladanieOdbyt2
-        Hladanie3 = Nastavenia.UzivatelOasis.HladanieOdbyt3
-        Hladanie4 = Nastavenia.UzivatelOasis.HladanieOdbyt4
-        Hladanie5 = Nastavenia.UzivatelOasis.HladanieOdbyt5
+        Hladanie1 = AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.HladanieOdbyt1
+        Hladanie2 = AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.HladanieOdbyt2
+        Hladanie3 = AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.HladanieOdbyt3
+        Hladanie4 = AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.HladanieOdbyt4
+        Hladanie5 = AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.HladanieOdbyt5
         HladanieNastavenieOdkaz = 131
         HladanieLayout = "Odbyt"
         Agenda = "INV"
