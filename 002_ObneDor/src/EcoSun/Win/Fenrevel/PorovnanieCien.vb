@@ -38,7 +38,7 @@ Public Class PorovnanieCien
     ''' choice.
     ''' </summary>
     Public VybranaCena As Decimal = Decimal.MaxValue
-    Public VybranyPovod As ObneDor.EcoSun.Data.ePovodCeny = ObneDor.EcoSun.Data.ePovodCeny.NedefinovanyPovod
+    Public VybranyPovod As ObneDor.EcoSun.Data.ePovodCeny = ObneDor.EcoSun.Data.ePovodCeny.Nedefinovaný
 
     Private Sub Incializuj()
 
@@ -60,7 +60,7 @@ Public Class PorovnanieCien
 
                     ' The returned price is not used here; the call runs before
                     ' PouzitaCenaZCennika and lCenaZKarty are read below.
-                    Dim tCena = Me.AktCenyNaKarte.DajNajlepsiuCenu(Me.FocusedKarta, ObneDor.EcoSun.Data.tCennik.eTypCennika.Predajny)
+                    Dim tCena = Me.AktCenyNaKarte.DajNajlepsiuCenu(Me.FocusedKarta, ObneDor.EcoSun.Data.tCennik.eTypCennika.Na_zákazníka)
 
 
                     ' Placeholders are out of order on purpose: {3} puts the unit suffix right
@@ -83,14 +83,14 @@ Public Class PorovnanieCien
                     ' AktCenyNaKarte, whose level each call compares against to skip the level
                     ' already in use.
                     With Me.ADE.Nastavenia.GlobalOasis
-                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny1, .MenaCeny1, eCenoveHladiny.Cena1, Zoznam)
-                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny2, .MenaCeny2, eCenoveHladiny.Cena2, Zoznam)
-                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny3, .MenaCeny3, eCenoveHladiny.Cena3, Zoznam)
-                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny4, .MenaCeny4, eCenoveHladiny.Cena4, Zoznam)
-                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny5, .MenaCeny5, eCenoveHladiny.Cena5, Zoznam)
-                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny6, .MenaCeny6, eCenoveHladiny.Cena6, Zoznam)
-                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny7, .MenaCeny7, eCenoveHladiny.Cena7, Zoznam)
-                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny8, .MenaCeny8, eCenoveHladiny.Cena8, Zoznam)
+                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny1, .MenaCeny1, eCenoveHladiny.Cena_1, Zoznam)
+                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny2, .MenaCeny2, eCenoveHladiny.Cena_2, Zoznam)
+                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny3, .MenaCeny3, eCenoveHladiny.Cena_3, Zoznam)
+                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny4, .MenaCeny4, eCenoveHladiny.Cena_4, Zoznam)
+                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny5, .MenaCeny5, eCenoveHladiny.Cena_5, Zoznam)
+                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny6, .MenaCeny6, eCenoveHladiny.Cena_6, Zoznam)
+                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny7, .MenaCeny7, eCenoveHladiny.Cena_7, Zoznam)
+                        Me.PridajDalsiuCenu(tKarta, .CharakterCeny8, .MenaCeny8, eCenoveHladiny.Cena_8, Zoznam)
                     End With
 
 
@@ -104,12 +104,12 @@ Public Class PorovnanieCien
 
     Private Sub PridajDalsiuCenu(ByVal DalsieCeny As ObneDor.EcoSun.Data.CenyNaKarte, ByVal charakterCeny As eCharakterCeny, ByVal mena As ObneDor.EcoSun.Data.tMena, ByVal hladina As eCenoveHladiny, ByVal lZoznamCennikov As List(Of ObneDor.EcoSun.Data.CenyNaKarte.CennikItem))
         ' Skips levels with an undefined character and the level AktCenyNaKarte already uses.
-        If charakterCeny = eCharakterCeny.NedefinovanaCena Or Me.AktCenyNaKarte.CenovaHladina = hladina Then Exit Sub
+        If charakterCeny = eCharakterCeny.Nepoužívať Or Me.AktCenyNaKarte.CenovaHladina = hladina Then Exit Sub
         If Me.JeZhodnaMena(mena) = False Then Exit Sub
         ' The level and NechcemCennik must be set before DajNajlepsiuCenu, which reads them.
         DalsieCeny.CenovaHladina = hladina
         DalsieCeny.NechcemCennik = True
-        Dim tNovejsia = DalsieCeny.DajNajlepsiuCenu(Me.FocusedKarta, ObneDor.EcoSun.Data.tCennik.eTypCennika.Predajny)
+        Dim tNovejsia = DalsieCeny.DajNajlepsiuCenu(Me.FocusedKarta, ObneDor.EcoSun.Data.tCennik.eTypCennika.Na_zákazníka)
         If tNovejsia <> 0 Then
             lZoznamCennikov.Add(DalsieCeny.lCenaZKarty)
         End If
