@@ -30,22 +30,22 @@ Public Class InfoZbernaFaktura
 
         JeGridPanel = True
         If TypeOf laky_doklad Is tDokladVE Then
-            DoklTypPoh = eTpoh.Prijemka
+            DoklTypPoh = eTpoh.VE
         ElseIf TypeOf laky_doklad Is tDokladPE Then
-            DoklTypPoh = eTpoh.Vydajka
+            DoklTypPoh = eTpoh.PE
         End If
         ' Incializuj reads aky_doklad, so it must be set here by one of these two branches. For
         ' ZberneDL the passed document is itself the collective invoice.
-        If laky_doklad.TypZbernehoDokladu = eTypZbernyDoklad.ZberneDL Then
+        If laky_doklad.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA Then
             aky_doklad = laky_doklad
-        ElseIf laky_doklad.TypZbernehoDokladu = eTypZbernyDoklad.ZberPolFS1PolFP Then
+        ElseIf laky_doklad.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL Then
             Me.UPanelGridZberFA.DC_Postfix = "Zber_Info_VE"
 
 
             Select Case DoklTypPoh
-                Case eTpoh.Prijemka
+                Case eTpoh.VE
                     aky_doklad = CType(laky_doklad, tDokladVE).ZbernaFa
-                Case eTpoh.Vydajka
+                Case eTpoh.PE
                     aky_doklad = CType(laky_doklad, tDokladPE).ZbernaFa
             End Select
             ' The form was opened from a delivery note. Its collective invoice is shown instead,
@@ -56,7 +56,7 @@ Public Class InfoZbernaFaktura
         ' Purchase and sales use different postfixes and grid names, so the two views never share
         ' the same names.
         Select Case DoklTypPoh
-            Case eTpoh.Prijemka
+            Case eTpoh.VE
                 Me.UPanelGridZberFA.DC_Postfix = "ZbI_FA_VE"
                 Me.UPanelGridZberFAPolozky.DC_Postfix = "ZbI_FAPOL_VE"
                 Me.UPanelGridDLZbernej.DC_Postfix = "ZbI_DL_VE"
@@ -71,7 +71,7 @@ Public Class InfoZbernaFaktura
                 Me.UPanelGridZberFAPolozky.GridControl.Name = "ZbI_FAPOL_VE"
                 Me.UPanelGridDLZbernej.GridControl.Name = "ZbI_DL_VE"
                 Me.UPanelGridDLZbernejPol.GridControl.Name = "ZbI_DLPOL_VE"
-            Case eTpoh.Vydajka
+            Case eTpoh.PE
                 Me.UPanelGridZberFA.DC_Postfix = "ZbI_FA_PE"
                 Me.UPanelGridZberFAPolozky.DC_Postfix = "ZbI_FAPOL_PE"
                 Me.UPanelGridDLZbernej.DC_Postfix = "ZbI_DL_PE"
@@ -116,9 +116,9 @@ Public Class InfoZbernaFaktura
         Dim xpsmz As XPCollectionSun = Nothing
 
         Select Case DoklTypPoh
-            Case eTpoh.Prijemka
+            Case eTpoh.VE
                 xpsmz = CType(aky_doklad, tDokladVE).ZberneDl
-            Case eTpoh.Vydajka
+            Case eTpoh.PE
                 xpsmz = CType(aky_doklad, tDokladPE).ZberneDl
         End Select
 
