@@ -47,21 +47,21 @@ Public Class InfoObjednavkaFaktura
         ' to the reverse view, where the left side shows the stock document and the right side its
         ' orders.
         If TypeOf laky_doklad Is tDokladOVPFD Then
-            DoklTypPoh = eTpoh.FaktordOdb
+            DoklTypPoh = eTpoh.OV_PFD
         ElseIf TypeOf laky_doklad Is tDokladODPFV Then
-            DoklTypPoh = eTpoh.FaktVyd
+            DoklTypPoh = eTpoh.OD_PFV
         ElseIf TypeOf laky_doklad Is tDokladPE Then
-            DoklTypPoh = eTpoh.PrijemVkladu
+            DoklTypPoh = eTpoh.PE
             typZObjed = False
         ElseIf TypeOf laky_doklad Is tDokladVE Then
-            DoklTypPoh = eTpoh.VydajVkladu
+            DoklTypPoh = eTpoh.VE
             typZObjed = False
         End If
 
 
         ' Each document kind gets its own postfix and grid names, so the four panels stay distinct
         ' from the same panels opened for another kind.
-        If DoklTypPoh = eTpoh.FaktordOdb Then
+        If DoklTypPoh = eTpoh.OV_PFD Then
             UPanelGridOBJ2FA.DC_Postfix = "OV2FA"
             UPanelGridOBJ2FAPoali.DC_Postfix = "OV2FA_POL"
             UPanelGridFA4OBJ.DC_Postfix = "FA4OV"
@@ -70,7 +70,7 @@ Public Class InfoObjednavkaFaktura
             UPanelGridOBJ2FAPoali.GridControl.Name = "Grid_OV2FA_POL"
             UPanelGridFA4OBJ.GridControl.Name = "Grid_FA4OV"
             UPanelGridFA4OBJPol.GridControl.Name = "Grid_FA4OV_Pol"
-        ElseIf DoklTypPoh = eTpoh.FaktVyd Then
+        ElseIf DoklTypPoh = eTpoh.OD_PFV Then
             UPanelGridOBJ2FA.DC_Postfix = "OD2FA"
             UPanelGridOBJ2FAPoali.DC_Postfix = "OD2FA_POL"
             UPanelGridFA4OBJ.DC_Postfix = "FA4OD"
@@ -79,7 +79,7 @@ Public Class InfoObjednavkaFaktura
             UPanelGridOBJ2FAPoali.GridControl.Name = "Grid_OD2FA_POL"
             UPanelGridFA4OBJ.GridControl.Name = "Grid_FA4OD"
             UPanelGridFA4OBJPol.GridControl.Name = "Grid_FA4OD_Pol"
-        ElseIf DoklTypPoh = eTpoh.PrijemVkladu Then
+        ElseIf DoklTypPoh = eTpoh.PE Then
             UPanelGridOBJ2FA.DC_Postfix = "PE2OBJ"
             UPanelGridOBJ2FAPoali.DC_Postfix = "PE2OBJ_POL"
             UPanelGridFA4OBJ.DC_Postfix = "OBJ4PE"
@@ -88,7 +88,7 @@ Public Class InfoObjednavkaFaktura
             UPanelGridOBJ2FAPoali.GridControl.Name = "Grid_PE2OBJ_POL"
             UPanelGridFA4OBJ.GridControl.Name = "Grid_OBJ4PE"
             UPanelGridFA4OBJPol.GridControl.Name = "Grid_OBJ4PE_Pol"
-        ElseIf DoklTypPoh = eTpoh.VydajVkladu Then
+        ElseIf DoklTypPoh = eTpoh.VE Then
             UPanelGridOBJ2FA.DC_Postfix = "VE2OBJ"
             UPanelGridOBJ2FAPoali.DC_Postfix = "VE2OBJ_POL"
             UPanelGridFA4OBJ.DC_Postfix = "OBJ4VE"
@@ -115,13 +115,13 @@ Public Class InfoObjednavkaFaktura
         UPanelGridOBJ2FA.RokVisible = True
         UPanelGridOBJ2FA.ZakazEdit = True
         UPanelGridOBJ2FA.InitAsParent(xpcDokladObj, Nothing, AplikaciaWin, , False)
-        UPanelGridOBJ2FA.SchovajToolbar()
+        UPanelGridOBJ2FA.SchovajToolbar(False)
 
 
         ' Incializacia slaveObject
         UPanelGridOBJ2FAPoali.ZakazEdit = True
         UPanelGridOBJ2FAPoali.InitAsChildPanel(UPanelGridOBJ2FA, "Polozky", Nothing, AplikaciaWin)
-        UPanelGridOBJ2FAPoali.SchovajToolbar()
+        UPanelGridOBJ2FAPoali.SchovajToolbar(False)
 
         Dim XpcFaktura As XPCollectionSun
         If typZObjed Then
@@ -139,7 +139,7 @@ Public Class InfoObjednavkaFaktura
         UPanelGridFA4OBJ.RokVisible = True
         UPanelGridFA4OBJ.ZakazEdit = True
         UPanelGridFA4OBJ.InitAsParent(XpcFaktura, Nothing, AplikaciaWin,)
-        UPanelGridFA4OBJ.SchovajToolbar()
+        UPanelGridFA4OBJ.SchovajToolbar(False)
 
         ' Incializacia slaveObject
         UPanelGridFA4OBJPol.ZakazEdit = True
@@ -153,7 +153,7 @@ Public Class InfoObjednavkaFaktura
             End If
         End If
 
-        UPanelGridFA4OBJPol.SchovajToolbar()
+        UPanelGridFA4OBJPol.SchovajToolbar(False)
 
         ' The handlers depend on direction. From an order, the left items are bolded and moving on
         ' the right items drives them. Otherwise the right items and headers are bolded and moving
