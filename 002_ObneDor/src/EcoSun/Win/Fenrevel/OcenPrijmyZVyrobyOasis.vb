@@ -100,20 +100,20 @@ Public Class OcenPrijmyZVyrobyOasis
         LayoutControlItemDateDo.ContentVisible = False
 
         Select Case akaHodnota
-            Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.Obdobie
+            Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.ZaObdobie
                 LayoutControlItemObdobie.ContentVisible = True
 
-            Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.OznaceneInv
+            Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.OznacX
 
 
-            Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.OznaceneNeskl
+            Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.OznaxV
 
 
             Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.RozsahDatumov
                 LayoutControlItemDateOd.ContentVisible = True
                 LayoutControlItemDateDo.ContentVisible = True
 
-            Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.AlleDoklady
+            Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.Vsetky
 
         End Select
 
