@@ -1144,6 +1144,7 @@ Public Enum eTypMJ
     <System.ComponentModel.Browsable(False)> PoctovaMJ = 11
     <System.ComponentModel.Browsable(False)> Sustava = 12
     <System.ComponentModel.Browsable(False)> Vydaj = 13
+    <System.ComponentModel.Browsable(False)> nieje = 14
 End Enum
 
 Public Enum eTypMJPV
@@ -1274,4 +1275,5 @@ Public Enum eTpoh
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Claney_pohyb")> Claney_pohyb = 933
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("FA_Vydana")> FA_Vydana = 934
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("oDagenerAutoPredkontUCTOVANIEPI")> oDagenerAutoPredkontUCTOVANIEPI = 935
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("obNakup")> obNakup = 936
 End Enum

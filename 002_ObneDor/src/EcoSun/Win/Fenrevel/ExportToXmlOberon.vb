@@ -86,7 +86,7 @@ Namespace EcoSun.Win.Fenrevel
                 ' number and variable symbol, so a document without a VS is left out entirely. In
                 ' VB a Nothing string also equals "", so it is skipped too. Skipped documents
                 ' leave rc unchanged.
-                If lDoklad.Tpoh = eTpoh.eTpohObjKRozpocet_PE100 AndAlso CType(CObj(lDoklad), tDokladPE).VS = "" Then
+                If lDoklad.Tpoh = eTpoh.PE AndAlso CType(CObj(lDoklad), tDokladPE).VS = "" Then
                     Continue For
                 End If
 
@@ -121,11 +121,11 @@ Namespace EcoSun.Win.Fenrevel
 
                 ' Received documents use Cislo for FS200 and for any other non-PE100 type alike;
                 ' only PE100 substitutes its VS.
-                If lDoklad.Tpoh = eTpoh.eTpohFaktVydana_FS200 Then
+                If lDoklad.Tpoh = eTpoh.VE Then
                     pVystupSubor.WriteLine(String.Format("     <Record Number=""{0}"">", lDoklad.Cislo.ToString))
                     PridajVystupRiadok(pVystupSubor, "Document_Number", lDoklad.Cislo.ToString)
 
-                ElseIf lDoklad.Tpoh = eTpoh.eTpohObjKRozpocet_PE100 Then
+                ElseIf lDoklad.Tpoh = eTpoh.PE Then
                     ' CObj lets the compiler accept the cast to tDokladPE. It succeeds at run time
                     ' only when the object really is a tDokladPE.
                     pVystupSubor.WriteLine(String.Format("     <Record Number=""{0}"">", CType(CObj(lDoklad), tDokladPE).VS))
@@ -151,10 +151,10 @@ Namespace EcoSun.Win.Fenrevel
                 PridajVystupRiadok(pVystupSubor, "Date_Delivery", lDoklad.Datum.ToString("dd.MM.yyyy"))
                 PridajVystupRiadok(pVystupSubor, "Date_Expiration", lDoklad.DatumSplatnosti.ToString("dd.MM.yyyy"))
                 PridajVystupRiadok(pVystupSubor, "Date_VAT", lDoklad.DatumDanPln.ToString("dd.MM.yyyy"))
-                If lDoklad.Tpoh = eTpoh.eTpohFaktVydana_FS200 Then
+                If lDoklad.Tpoh = eTpoh.VE Then
                     PridajVystupRiadok(pVystupSubor, "Number_DeliveryNote", lDoklad.Cislo.ToString)
 
-                ElseIf lDoklad.Tpoh = eTpoh.eTpohObjKRozpocet_PE100 Then
+                ElseIf lDoklad.Tpoh = eTpoh.PE Then
                     PridajVystupRiadok(pVystupSubor, "Number_DeliveryNote", CType(CObj(lDoklad), tDokladPE).VS)
 
                 Else
@@ -177,10 +177,10 @@ Namespace EcoSun.Win.Fenrevel
                 pVystupSubor.WriteLine("    <Payment_Method><![CDATA[ ]]></Payment_Method>")
                 pVystupSubor.WriteLine("    <Bank_Account/>")
 
-                If lDoklad.Tpoh = eTpoh.eTpohFaktVydana_FS200 Then
+                If lDoklad.Tpoh = eTpoh.VE Then
                     PridajVystupRiadok(pVystupSubor, "Symbol_Variable", lDoklad.Cislo.ToString)
 
-                ElseIf lDoklad.Tpoh = eTpoh.eTpohObjKRozpocet_PE100 Then
+                ElseIf lDoklad.Tpoh = eTpoh.PE Then
                     PridajVystupRiadok(pVystupSubor, "Symbol_Variable", CType(CObj(lDoklad), tDokladPE).VS)
 
                 Else
@@ -402,7 +402,7 @@ Namespace EcoSun.Win.Fenrevel
 
             For Each lDoklad As tDokladFS In oznacene1
                 pocitadlo += 1
-                If lDoklad.Tpoh = eTpoh.eTpohObjKRozpocet_PE100 AndAlso CType(CObj(lDoklad), tDokladPE).VS = "" Then
+                If lDoklad.Tpoh = eTpoh.PE AndAlso CType(CObj(lDoklad), tDokladPE).VS = "" Then
                     Continue For
                 End If
 
@@ -430,13 +430,13 @@ Namespace EcoSun.Win.Fenrevel
                 pVystupSubor.WriteLine("   <InvoicesIssued>")
 
 
-                If lDoklad.Tpoh = eTpoh.eTpohFaktVydana_FS200 Then
+                If lDoklad.Tpoh = eTpoh.VE Then
                     ' For FS200, issued invoices use CisloFa as the record and document number.
                     ' Other non-PE100 types use Cislo.
                     pVystupSubor.WriteLine(String.Format("     <Record Number=""{0}"">", lDoklad.CisloFa.ToString))
                     PridajVystupRiadok(pVystupSubor, "Document_Number", lDoklad.CisloFa.ToString)
 
-                ElseIf lDoklad.Tpoh = eTpoh.eTpohObjKRozpocet_PE100 Then
+                ElseIf lDoklad.Tpoh = eTpoh.PE Then
                     pVystupSubor.WriteLine(String.Format("     <Record Number=""{0}"">", CType(CObj(lDoklad), tDokladPE).VS))
                     PridajVystupRiadok(pVystupSubor, "Document_Number", CType(CObj(lDoklad), tDokladPE).VS)
 
@@ -455,10 +455,10 @@ Namespace EcoSun.Win.Fenrevel
                 ' Date_Expiration.
                 pVystupSubor.WriteLine("    <Expiration_Term>14</Expiration_Term>")
 
-                If lDoklad.Tpoh = eTpoh.eTpohFaktVydana_FS200 Then
+                If lDoklad.Tpoh = eTpoh.VE Then
                     PridajVystupRiadok(pVystupSubor, "Number_DeliveryNote", lDoklad.Cislo.ToString)
 
-                ElseIf lDoklad.Tpoh = eTpoh.eTpohObjKRozpocet_PE100 Then
+                ElseIf lDoklad.Tpoh = eTpoh.PE Then
                     PridajVystupRiadok(pVystupSubor, "Number_DeliveryNote", CType(CObj(lDoklad), tDokladPE).VS)
 
                 Else
@@ -482,10 +482,10 @@ Namespace EcoSun.Win.Fenrevel
                 pVystupSubor.WriteLine("    <Notice><![CDATA[ ]]></Notice>")
                 pVystupSubor.WriteLine("    <Payment_Method>Prevodný príkaz</Payment_Method>")
                 pVystupSubor.WriteLine("    <Bank_Account/>")
-                If lDoklad.Tpoh = eTpoh.eTpohFaktVydana_FS200 Then
+                If lDoklad.Tpoh = eTpoh.VE Then
                     PridajVystupRiadok(pVystupSubor, "Symbol_Variable", lDoklad.CisloFa.ToString)
 
-                ElseIf lDoklad.Tpoh = eTpoh.eTpohObjKRozpocet_PE100 Then
+                ElseIf lDoklad.Tpoh = eTpoh.PE Then
                     PridajVystupRiadok(pVystupSubor, "Symbol_Variable", CType(CObj(lDoklad), tDokladPE).VS)
 
                 Else
@@ -752,7 +752,7 @@ Namespace EcoSun.Win.Fenrevel
         ''' </summary>
         Private Sub PridajVystupRiadok(ByRef pVystup As StringWriter, pTag As String, pHodnota As String, Optional pPocetTAB As Integer = 1)
             Dim CSVString As String
-            IfEmpty(pHodnota, String.Empty)
+            ExtensionsString.IfEmpty(pHodnota, String.Empty)
             ' Values are not entity-escaped. Characters that would break the markup are replaced
             ' by words or dropped instead. Example: A&B <x> becomes "A and B  lt x gt ". The
             ' exported text therefore differs from the stored one whenever it contains these
