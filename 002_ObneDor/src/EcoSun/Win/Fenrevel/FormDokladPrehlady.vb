@@ -62,12 +62,12 @@ Namespace EcoSun.Win.Fenrevel
             If readLoaded Then
                 Select Case page.Name
                     Case BXtraTabPageT1.Name
-                        Dim uPOdbytTerm = New uPanelDokladyPrehladOdbytuZaObd(AplikaciaWin, eTpoh.tpOdby, Me, BXtraTabPageT1.Text)
+                        Dim uPOdbytTerm = New uPanelDokladyPrehladOdbytuZaObd(AplikaciaWin, eTpoh.VE, Me, BXtraTabPageT1.Text)
                         _formatter.NastavFormatHodnotamPanelu(uPOdbytTerm)
                         page.AddPanel(uPOdbytTerm, LayNew)
                         uPOdbytTerm.initAsData()
                     Case BXtraTabPageT2.Name
-                        Dim uPNakupTerm = New uPanelDokladyPrehladOdbytuZaObd(AplikaciaWin, eTpoh.tpNakup, Me, BXtraTabPageT2.Text)
+                        Dim uPNakupTerm = New uPanelDokladyPrehladOdbytuZaObd(AplikaciaWin, eTpoh.PE, Me, BXtraTabPageT2.Text)
                         _formatter.NastavFormatHodnotamPanelu(uPNakupTerm)
                         page.AddPanel(uPNakupTerm, LayNew)
                         uPNakupTerm.initAsData()

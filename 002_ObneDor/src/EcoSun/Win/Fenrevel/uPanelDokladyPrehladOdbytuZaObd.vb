@@ -306,7 +306,7 @@ Public Class uPanelDokladyPrehladOdbytuZaObd
     Private Sub BSimpleButton2_Click(sender As Object, e As EventArgs) Handles BSimpleButton2.Click
         ' prijemky_FP prints under the sales title, and every other kind prints under the purchase
         ' title.
-        If Me.oTpoh = eTpoh.prijemky_FP Then
+        If Me.oTpoh = eTpoh.VE Then
             PrintComponenet(BLayoutControl1, "Prehľad odbytu", True)
         Else
             PrintComponenet(BLayoutControl1, "Prehľad nákupu", True)
