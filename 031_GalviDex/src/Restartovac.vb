@@ -18,11 +18,19 @@ Public Class Restartovac
         If lProcessWF IsNot Nothing Then
             Dim lCesta = lProcessWF.MainModule.FileName
             Dim lAdresar = IO.Path.GetDirectoryName(lCesta)
+            Dim lArgumenty = String.Empty
+            ' Under Mono the process file is mono itself: mono starts the program again with its command line, the
+            ' program's .exe (the one mapped into the process) by its full path and its folder as working folder.
+            If IO.File.Exists($"/proc/{ProcessID}/cmdline") AndAlso IO.Path.GetFileName(lCesta).StartsWith("mono") Then
+                Dim lExe = IO.File.ReadLines($"/proc/{ProcessID}/maps").Select(Function(r) r.Substring(Math.Max(r.IndexOf("/"c), 0))).FirstOrDefault(Function(s) s.EndsWith(".exe", StringComparison.OrdinalIgnoreCase))
+                lArgumenty = String.Join(" ", IO.File.ReadAllText($"/proc/{ProcessID}/cmdline").TrimEnd(ChrW(0)).Split(ChrW(0)).Skip(1).Select(Function(a) """" & If(lExe IsNot Nothing AndAlso IO.Path.GetFileName(a) = IO.Path.GetFileName(lExe), lExe, a) & """"))
+                If lExe IsNot Nothing Then lAdresar = IO.Path.GetDirectoryName(lExe)
+            End If
 
             ' The path and folder are read before the kill, because an ended process's module can
             ' no longer be read. Kill looks the process up again and does not wait for it to exit.
             Kill()
-            ProcessStart(lCesta, lAdresar)
+            ProcessStart(lCesta, lAdresar, lArgumenty)
         End If
 
     End Sub
@@ -44,10 +52,11 @@ Public Class Restartovac
         Return lReturn
     End Function
 
-    Private Sub ProcessStart(pCesta As String, pAdresar As String)
+    Private Sub ProcessStart(pCesta As String, pAdresar As String, pArgumenty As String)
         Dim lProcess As New Process
         With lProcess.StartInfo
             .FileName = pCesta
+            .Arguments = pArgumenty
             .WorkingDirectory = pAdresar
         End With
         lProcess.Start()
