@@ -179,8 +179,8 @@ Public Class RunServiceStartParam
                 Else
                     LogPrikazovehoRiadka.Chyba("Funkcia BangJoo očakáva kód pracoviska.")
                 End If
-            Case "TECHMATSKSYNCHRONIZACIA"
-                LogPrikazovehoRiadka.SpustenaMetoda("RunService", "RunTechmatSkSynchronizacia")
+            Case "DALLEVIOSKSYNCHRONIZACIA"
+                LogPrikazovehoRiadka.SpustenaMetoda("RunService", "RunDallevioSkSynchronizacia")
                 Service.RunDallevioSkSynchronizacia(ADE)
             Case "ABI"
                 ' Index 2 holds the BI report id and index 1 is not read. Argumenty(2) is indexed

@@ -773,7 +773,7 @@ Public Class SpustacieParametreEcoSun
         lHesloPrihlasenia = pouzivatel_h
 
         Dim AppParams As String() = {}
-        AppParams = New String() {"-rImportBASEObjD", pArgumenty(2)}
+        AppParams = New String() {"-rImportBASEObjD".Substring(2), pArgumenty(2)}
         volaneProstredie = pArgumenty(2)
 
         If PripravProstredie(oAppWin, volaneMeno, lHesloPrihlasenia) Then

@@ -128,7 +128,7 @@ namespace ObneDor.EcoSun.Com
             else
             {
                 var Prikaz = new SqlPrikazyData(this.oAplikaciaData);
-                string text1 = string.Format("{2}/{0} (V{1})", oAplikaciaData.DefaultDataLayerSun.Connection.Database, this.oAplikaciaData.AktualnaVerziaDat, Prikaz.SQLType.ToString());
+                string text1 = string.Format("{2}/{0} (V{1})", oAplikaciaData.DefaultDataLayerSun.ConnectionSun.Database, this.oAplikaciaData.AktualnaVerziaDat, Prikaz.SQLType.ToString());
                 text = string.Format(My.Resources.Resources.Databaza_0, text1);
                 if (iTypNavratu == 0)
                 {

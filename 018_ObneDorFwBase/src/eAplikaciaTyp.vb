@@ -430,6 +430,7 @@ Public Enum eAplikaciaTyp
     Pamat = Pam
     Esuhrny = Esw
     EcoSunGenOl = EcoSun
+    WINDOWS = Win
     Uctovnictvo = Ucto
     EcoSun9 = EcoSun
     MelvavelSobasy = Melvavel

@@ -2809,6 +2809,7 @@ Public Class ImportVfpEcosun
         OasisDododVsetky = 0
         OasisDododFullPovolene = 1
         OasisDododAkt = 2
+        OnlyClients = OasisDododFullPovolene
     End Enum
 
     ''' <summary>
