@@ -152,7 +152,7 @@ namespace ObneDor.EcoSun.Com
                 string name = "??????";
                 // The unit of work is disposed as soon as the name has been read, so the found
                 // record is not kept.
-                using (UnitOfWorkSun sun1 = new UnitOfWorkSun(this.oAplikaciaData))
+                using (UnitOfWorkSun sun1 = new UnitOfWorkEcoSun(this.oAplikaciaData))
                 {
                     tOrganizacia Rec = (tOrganizacia)sun1.FindObject(typeof(tOrganizacia), CriteriaOperator.Parse("z_r1=?", zr1));
                     if (Rec != null)
@@ -213,7 +213,7 @@ namespace ObneDor.EcoSun.Com
                 string name = "X";
                 // This unit of work is not disposed, because the CrmUloha it creates keeps using
                 // it to save the task.
-                var uow = new UnitOfWorkSun(this.oAplikaciaData);
+                var uow = new UnitOfWorkEcoSun(this.oAplikaciaData);
                 if (!string.IsNullOrEmpty(zr1))
                 {
                     tOrganizacia Rec = (tOrganizacia)uow.FindObject(typeof(tOrganizacia), CriteriaOperator.Parse("z_r1=?", zr1));
