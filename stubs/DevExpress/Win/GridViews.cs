@@ -674,7 +674,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public virtual void ShowEditor() { var c = new CancelEventArgs(); ShowingEditor?.Invoke(this, c); if (!c.Cancel) ShownEditor?.Invoke(this, EventArgs.Empty); }
         public virtual void HideEditor() { HiddenEditor?.Invoke(this, EventArgs.Empty); }
         public virtual void CloseEditor() { if (editingValue != null) { var v = editingValue; editingValue = null; var e = new BaseContainerValidateEditorEventArgs(v); ValidatingEditor?.Invoke(this, e); if (e.Valid) SetFocusedValue(e.Value); } HideEditor(); }
-        public virtual bool PostEditor() { CloseEditor(); return true; }
+        public override bool PostEditor() { CloseEditor(); return true; }
         public void ShowEditorByKey(KeyEventArgs e) => ShowEditor();
         public bool ValidateEditor() => true;
         // filtering, finding, sorting

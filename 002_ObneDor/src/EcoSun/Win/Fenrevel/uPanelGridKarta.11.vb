@@ -43,7 +43,7 @@ Partial Public Class uPanelGridKarta
         ' Only goods, material and product cards are included. An empty VybranySkladOid means all
         ' warehouses. Stav00 and CenaPriem00 are the opening quantity and average price.
         Dim kartyPreSklad = New XPQuery(Of tKarta)(uow).Where(
-            Function(k) (k.Katalog.Charakter = eKartaChar.Tovar Or k.Katalog.Charakter = eKartaChar.Material Or k.Katalog.Charakter = eKartaChar.Vyrobok) And
+            Function(k) (k.Katalog.Charakter = eCharakterKarty.Skladová Or k.Katalog.Charakter = eCharakterKarty.Skladová Or k.Katalog.Charakter = eCharakterKarty.Skladová) And
                         If(VybranySkladOid.IsNotEmpty, k.Sklad.Oid = VybranySkladOid, True)) _
                 .Select(Function(k) New With {.OidKarty = k.Oid, .Sklad = k.Sklad.Cislo, .Cislo = k.Katalog.Cislo, .Nazov = k.Katalog.Nazov, .pociatocnyStav = k.Stav00, .priemernaCena = k.Katalog.CenaPriem00}).ToList
 
@@ -77,7 +77,7 @@ Partial Public Class uPanelGridKarta
         ' This filter must match the current-year query. Otherwise cards would look one-sided only
         ' because one query filtered them out.
         Dim kartyPredRok = New XPQuery(Of tKarta)(uow00).Where(
-            Function(k) (k.Katalog.Charakter = eKartaChar.Tovar Or k.Katalog.Charakter = eKartaChar.Material Or k.Katalog.Charakter = eKartaChar.Vyrobok) And
+            Function(k) (k.Katalog.Charakter = eCharakterKarty.Skladová Or k.Katalog.Charakter = eCharakterKarty.Skladová Or k.Katalog.Charakter = eCharakterKarty.Skladová) And
                         If(VybranySkladOid.IsNotEmpty, k.Sklad.Oid = VybranySkladOid, True)) _
             .Select(Function(k) New With {.OidKarty = k.Oid, .Sklad = k.Sklad.Cislo, .Cislo = k.Katalog.Cislo, .Nazov = k.Katalog.Nazov, .KoncorocnyStav = k.Stav12, .priemernaCena = k.Katalog.CenaPriem12}).ToList
 

@@ -408,12 +408,12 @@ Partial Public Class uPanelGridKarta
     End Sub
 
     Public Sub ZvyraznitNeplatneKarty()
-        Dim JeConditionNeplatne As String = String.Format(String.Format("[{0}] <> {1}", "PlatnostKarty", CInt(eStavy.VPlatnosti)))
+        Dim JeConditionNeplatne As String = String.Format(String.Format("[{0}] <> {1}", "PlatnostKarty", CInt(ePlatnostKarty.PlatnaKarta)))
         ' The older "not valid" condition is removed before the strikeout rules are added. Only
         ' the two specific states below are struck out.
         Dim RemoveFormatConditionAppl As StyleFormatCondition = DajConditionExpresion(JeConditionNeplatne)
         GridView.FormatConditions.Remove(RemoveFormatConditionAppl)
-        Dim JeConditionStrikeOut As String = String.Format(String.Format("[{0}] = {1}", "PlatnostKarty", CInt(eStavy.Neplatny)))
+        Dim JeConditionStrikeOut As String = String.Format(String.Format("[{0}] = {1}", "PlatnostKarty", CInt(ePlatnostKarty.NeplatnaKarta)))
         If Not UzJeConditionExpresion(JeConditionStrikeOut) Then
             Dim NewFormatCondition = New StyleFormatCondition()
             NewFormatCondition.ApplyToRow = True
@@ -425,7 +425,7 @@ Partial Public Class uPanelGridKarta
         End If
         ' A sold card is struck out only once its stock is zero or negative. Sold cards still
         ' holding stock look normal.
-        Dim JeConditionPredany As String = String.Format(String.Format("[{0}] = {1} and [{2}]<=0", "PlatnostKarty", CInt(eStavy.Predany), "Stav"))
+        Dim JeConditionPredany As String = String.Format(String.Format("[{0}] = {1} and [{2}]<=0", "PlatnostKarty", CInt(ePlatnostKarty.NeplatnaPoVypredani), "Stav"))
         If Not UzJeConditionExpresion(JeConditionPredany) Then
             Dim NewFormatCondition = New StyleFormatCondition()
             NewFormatCondition.ApplyToRow = True
