@@ -282,8 +282,8 @@ Partial Public Class EditDoklad
                     Dim lTpFindStav = (From t In New XPQuery(Of tDokladTyp)(EditUnitOfWork)
                                        Where t.TrvalaObjednavka).Any
                     If lTpFindStav Then
-                        If (Not EditDokladFS Is Nothing AndAlso EditDokladFS.Tpoh = Enums.eDokladTpoh.FaktPredaj AndAlso EditDokladFS.DL) Or
-                        (Not EditDokladOPF Is Nothing AndAlso EditDokladOPF.Tpoh = Enums.eDokladTpoh.OPFPred AndAlso EditDokladOPF.OBJ = True AndAlso EditDokladOPF.Typ?.TrvalaObjednavka) Then
+                        If (Not EditDokladFS Is Nothing AndAlso EditDokladFS.Tpoh = eTpoh.VE AndAlso EditDokladFS.DL) Or
+                        (Not EditDokladOPF Is Nothing AndAlso EditDokladOPF.Tpoh = eTpoh.OD_PFV AndAlso EditDokladOPF.OBJ = True AndAlso EditDokladOPF.Typ?.TrvalaObjednavka) Then
                             lZobrazitZlavu = True
                         End If
                     End If

@@ -140,7 +140,7 @@ Partial Public Class EditDokladInterny
     ''' or 255.
     ''' </summary>
     Private Function jeZapozickovyTyp() As Boolean
-        If Me.EditDokladPIVI.Tpoh = ePohybMOAS.vydaj_150 Or Me.EditDokladPIVI.Tpoh = ePohybMOAS.prijem_250 Then
+        If Me.EditDokladPIVI.Tpoh = eTpoh.PI Or Me.EditDokladPIVI.Tpoh = eTpoh.VI Then
 
             If Me.EditDokladPIVI.Typ IsNot Nothing Then
                 If Me.EditDokladPIVI.Typ.TypPohybu.Kod = 154 Or Me.EditDokladPIVI.Typ.TypPohybu.Kod = 155 Or Me.EditDokladPIVI.Typ.TypPohybu.Kod = 254 Or Me.EditDokladPIVI.Typ.TypPohybu.Kod = 255 Then

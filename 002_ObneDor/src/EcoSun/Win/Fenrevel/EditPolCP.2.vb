@@ -111,7 +111,7 @@ Partial Public Class EditPolCP
         If AplikaciaData.SpolocneAppData.Pelvino = True Then
             Me.BLayoutControlItemPrirazkaPercento.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             Me.BCalcEditPrirazkaPercento.ReadOnly = True
-            BindXpoTextEdit(BCalcEditPrirazkaPercento, NameOf(tPolFenrevel.PrirazkaPercento))
+            BindXpoTextEdit(BCalcEditPrirazkaPercento, NameOf(tPolCPCD.PrirazkaPercento))
         Else
             Me.BLayoutControlItemPrirazkaPercento.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
         End If

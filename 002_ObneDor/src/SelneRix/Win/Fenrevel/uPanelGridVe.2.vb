@@ -74,7 +74,7 @@ Partial Public Class uPanelGridVe
         Dim aF As New FormPoklesObratov(oAplikaciaWin, aPopisUziv)
         If aF.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' The body sent is the same HTML shown in the dialog.
-            Dim aPoslane = ObneDor.EcoSun.Data.MailySelneRix.Posli(aF.VratEmailyAdresantov, String.Empty, String.Empty, "Prehľad poklesu v obratoch", aPopisUziv, ObneDor.Fw.Base.eMailyFormatTela.html, Nothing, Nothing)
+            Dim aPoslane = ObneDor.EcoSun.Data.MailyEcoSun.Posli(aF.VratEmailyAdresantov, String.Empty, String.Empty, "Prehľad poklesu v obratoch", aPopisUziv, ObneDor.Fw.Base.eMailyFormatTela.html, Nothing, Nothing)
             If aPoslane Then
                 MsgBox("Email sa podarilo odoslať.", vbOKOnly, "Oznamenie o odoslani emailu.")
             Else

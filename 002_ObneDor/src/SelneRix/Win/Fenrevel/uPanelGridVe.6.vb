@@ -138,7 +138,7 @@ Partial Public Class uPanelGridVe
 
                 ' The e-shop order check runs only when Miverio is set, and it uses the PDF
                 ' service for tDokladODPFV.
-                DpdWorkflow.SpracujDoklady(l, _logger, _pdfService.DajSelneRixPdfService(oAplikaciaWin, GetType(tDokladODPFV)), list2)
+                DpdWorkflow.SpracujDoklady(l, _logger, _pdfService.DajEcoSunPdfService(oAplikaciaWin, GetType(tDokladODPFV)), list2)
             End If
 
         End Using
