@@ -405,6 +405,8 @@ Partial Public Class tKatalog : Inherits XpoEcoSunStav : Implements IOasisCeny, 
         Ziadny
         Sumarny
         [Variant]
+        ' The stock card picker's "all cards" choice (no variant filter; uPanelGridKarta's VyberVariantov list); no card is of it.
+        <Global.System.ComponentModel.Browsable(False)> NeaplikovatVariant = -1
     End Enum
 
     ''' <summary>

@@ -26,7 +26,7 @@ Public Class VyberTypuCeny
         zakazVybery()
     End Sub
 
-    Sub Inicializuj(ByVal lParametrePreCeny As CenyNaKarte, ByVal lupanelgrid As uPanelGrid, ByVal loAplikaciaData As AplikaciaDataEcosun, ByVal lUow As UnitOfWorkSun, lBarEditItemCenaPopEdit As Object, lPrefixStlpca As String, lRobRefresh As Boolean, lZobrazZDokladu As Boolean)
+    Sub Inicializuj(ByVal lParametrePreCeny As CenyNaKarte, ByVal lupanelgrid As uPanelGrid, ByVal loAplikaciaData As AplikaciaDataEcosun, ByVal lUow As UnitOfWorkSun, lBarEditItemCenaPopEdit As Object, lPrefixStlpca As String, Optional lRobRefresh As Boolean = True, Optional lZobrazZDokladu As Boolean = False)
         oAplikaciaData = loAplikaciaData
         lGlobalOasis = oAplikaciaData.Nastavenia.GlobalOasis
         upanelgrid = lupanelgrid

@@ -97,7 +97,7 @@ Public Class VyberVariantovToolbarHelper
             CriteriaVyber = DirectCast(DirectCast(Panel, System.Windows.Forms.ContainerControl).ParentForm, bXtraForm).GridFormParam.Criteria
             'Pridame aj podmienku na varianty z nastavania
             If DirectCast(Panel.oAplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.GridKarietVyberVarianty Then
-                If lVariantTyp = tKatalog.eVariantTyp.Sumarne Then
+                If lVariantTyp = tKatalog.eVariantTyp.Sumarny Then
                     ' With the variant setting on, Sumarne adds the setting's variant criteria
                     ' with Or. Every other key keeps just the form criteria.
                     CriteriaVyber = CriteriaVyber Or tKarta.VariantCriteria(DirectCast(Panel.oAplikaciaData, AplikaciaDataEcosun))
@@ -107,11 +107,11 @@ Public Class VyberVariantovToolbarHelper
             Select Case lVariantTyp
                 Case tKatalog.eVariantTyp.NeaplikovatVariant
                     CriteriaVyber = Nothing 'Vrati vsetky 
-                Case tKatalog.eVariantTyp.Sumarne
+                Case tKatalog.eVariantTyp.Sumarny
                     CriteriaVyber = tKarta.VariantCriteriaLenSumarne(ADE)
-                Case tKatalog.eVariantTyp.ObjemnaKarta
+                Case tKatalog.eVariantTyp.Variant
                     CriteriaVyber = tKarta.VariantCriteriaLenVarianty(ADE)
-                Case tKatalog.eVariantTyp.Nulovy
+                Case tKatalog.eVariantTyp.Ziadny
                     CriteriaVyber = tKarta.VariantCriteriaBezVariantov(ADE)
             End Select
         End If
@@ -131,7 +131,7 @@ Public Class VyberVariantovToolbarHelper
         Zoznam.Add(lVyberVariantovItem.Kluc, lVyberVariantovItem)
 
         lVyberVariantovItem = New VyberVariantovItem()
-        lVyberVariantovItem.Kluc = Convert.ToInt32(tKatalog.eVariantTyp.Sumarne)
+        lVyberVariantovItem.Kluc = Convert.ToInt32(tKatalog.eVariantTyp.Sumarny)
         If VyberFilterVariantov Then
             lVyberVariantovItem.Nazov = "Aj sumárne varianty"
         Else
@@ -143,14 +143,14 @@ Public Class VyberVariantovToolbarHelper
         ' change meaning.
         If Not VyberFilterVariantov Then
             lVyberVariantovItem = New VyberVariantovItem()
-            lVyberVariantovItem.Kluc = Convert.ToInt32(tKatalog.eVariantTyp.ObjemnaKarta)
+            lVyberVariantovItem.Kluc = Convert.ToInt32(tKatalog.eVariantTyp.Variant)
             lVyberVariantovItem.Nazov = "Varianty"
             Zoznam.Add(lVyberVariantovItem.Kluc, lVyberVariantovItem)
         End If
 
         If Not VyberFilterVariantov Then
             lVyberVariantovItem = New VyberVariantovItem()
-            lVyberVariantovItem.Kluc = CInt(tKatalog.eVariantTyp.Nulovy)
+            lVyberVariantovItem.Kluc = CInt(tKatalog.eVariantTyp.Ziadny)
             lVyberVariantovItem.Nazov = "Bez variantov"
             Zoznam.Add(lVyberVariantovItem.Kluc, lVyberVariantovItem)
         End If

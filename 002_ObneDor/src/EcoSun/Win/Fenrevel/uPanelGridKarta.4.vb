@@ -287,7 +287,7 @@ Partial Public Class uPanelGridKarta
             Case eTypVyberu.ZoznamOznacenychVGride
                 ' Marked cards are those with OznacX = "X" in the unit of work's query, not only
                 ' the rows currently visible in the grid.
-                Dim lQuery = From kartaSkladova In New XPQuery(Of tKarta)(Uow)
+                Dim lQuery = From kartaSkladova In New DevExpress.Xpo.XPQuery(Of tKarta)(Uow)
                              Where kartaSkladova.OznacX = "X"
 
                 Return (From kartaSkladova In lQuery

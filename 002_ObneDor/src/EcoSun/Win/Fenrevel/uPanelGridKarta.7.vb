@@ -595,19 +595,19 @@ Partial Public Class uPanelGridKarta
 
                 ' Removing leaves the primary web shop as it is. The other types overwrite it with
                 ' the one chosen in the dialog.
-                If lZaradeniaObchodDlg.Typ <> ZaraditDoWebObchod.eTypZaradenia.Vyradit Then
+                If lZaradeniaObchodDlg.Typ <> ZaraditDoWebObchod.eTypZaradenia.Odpojit Then
                     lKatalog.WebObchod = lZaradeniaObchodDlg.WebObchod
                 End If
 
                 Select Case lZaradeniaObchodDlg.Typ
-                    Case ZaraditDoWebObchod.eTypZaradenia.Zaradit
+                    Case ZaraditDoWebObchod.eTypZaradenia.Nahradit
                         lKatalog.WebObchody = lZaradeniaObchodDlg.WebObchody
-                    Case ZaraditDoWebObchod.eTypZaradenia.Prezaradit
+                    Case ZaraditDoWebObchod.eTypZaradenia.Pripojit
                         ' Re-assigning merges the chosen shops into the existing ", "-separated
                         ' list, removing strips them from it, and plain assigning replaces the
                         ' list.
                         lKatalog.WebObchody = Retazce.ZlucenieSlov(lKatalog.WebObchody, lZaradeniaObchodDlg.WebObchody, ", ")
-                    Case ZaraditDoWebObchod.eTypZaradenia.Vyradit
+                    Case ZaraditDoWebObchod.eTypZaradenia.Odpojit
                         lKatalog.WebObchody = Retazce.OdstranenieSlov(lKatalog.WebObchody, lZaradeniaObchodDlg.WebObchody, ", ")
                 End Select
             End If

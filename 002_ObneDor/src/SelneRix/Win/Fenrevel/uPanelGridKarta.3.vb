@@ -46,10 +46,10 @@ Namespace EcoSun.Win.Fenrevel
                     ' counter below counts these stock-card rows.
                     SkladoveKarty2 = (From k In New XPQuery(Of tKartaSkladova)(Uow)
                                       Select k
-                                      Where k.Karta.CisloPLU > 0 And k.Sklad.Oid = PomObjPreGridSkladoveKarty.VybranySkladOid).ToList
+                                      Where k.CisloPLU > 0 And k.Sklad.Oid = PomObjPreGridSkladoveKarty.VybranySkladOid).ToList
 
                     For Each pKartaSkladova In SkladoveKarty2
-                        pKartaSkladova.Karta.CisloPLU = 0
+                        pKartaSkladova.CisloPLU = 0
                         PocetVynulovanychPLU += 1
                     Next
                     ' Commit happens only when something was reset. Otherwise the unit of work is
@@ -78,7 +78,7 @@ Namespace EcoSun.Win.Fenrevel
 
             ' This uses the panel's own Uow, not a separate unit of work.
             lKartyBezCislaPLU = (From k In New XPQuery(Of tKartaSkladova)(Uow)
-                                 Where k.Karta.CisloPLU > 0 And k.Sklad.Oid = lCurrentSkladOid
+                                 Where k.CisloPLU > 0 And k.Sklad.Oid = lCurrentSkladOid
                                  Select k).ToList
 
             ' Returns True only when no stock card of this warehouse has a PLU above zero. An
@@ -242,7 +242,7 @@ Namespace EcoSun.Win.Fenrevel
             If lSklad Is Nothing Then Exit Sub
 
             Dim lTypTerminalu As TerminalEan.eTyp = TerminalEan.VratTyp(AWE)
-            If lTypTerminalu = TerminalEan.eTyp.Ziadny Then
+            If lTypTerminalu = TerminalEan.eTyp.Nedefinovany Then
                 Info.Zakaz("Export číselníkov do prenosného terminálu nie je možný!", "Nie je definovaný typ prenosného terminálu!")
                 Exit Sub
             End If

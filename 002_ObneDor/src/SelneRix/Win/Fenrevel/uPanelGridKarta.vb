@@ -228,7 +228,7 @@ Partial Public Class uPanelGridKarta
             ZobrazitEditFormEAN = False
         ElseIf TypeOf EDP.EditObject Is tKarta AndAlso CType(EDP.EditObject, tKarta).Katalog IsNot Nothing Then
             ' Main variant items open the variant editor unless LorreRex is set.
-            If CType(EDP.EditObject, tKarta).Katalog.VariantTyp = CType(tKatalog.eVariantTyp.hlavna, tKatalog.eVariantTyp) Then
+            If CType(EDP.EditObject, tKarta).Katalog.VariantTyp = CType(tKatalog.eVariantTyp.Sumarny, tKatalog.eVariantTyp) Then
                 If Not ADE.SpolocneAppData.LorreRex Then
                     oTyp = GetType(EditKartaVariant)
                 End If
@@ -339,7 +339,7 @@ Partial Public Class uPanelGridKarta
                     Case GetType(tKartaSkladova)
                         .IDKarty = eCharakterKarty.Skladová
                     Case GetType(tKartaNeskladova)
-                        .IDKarty = eCharakterKarty.neskladom
+                        .IDKarty = eCharakterKarty.Neskladová
                     Case GetType(tKartaObal)
                         .IDKarty = eCharakterKarty.obal
                     Case GetType(tKartaKomis)
