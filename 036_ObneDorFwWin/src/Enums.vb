@@ -996,8 +996,8 @@ Public Enum DisabledUiControls
     None = 0
     Address = 1
     ' Further names other files use; each has a value of its own (none of the cases above).
-    <Global.System.ComponentModel.Browsable(False)> DisabledCiastkovyAdresaDorucenia = 1000
-    <Global.System.ComponentModel.Browsable(False)> Polozky = 1001
+    <Global.System.ComponentModel.Browsable(False)> DisabledCiastkovyAdresaDorucenia = 2
+    <Global.System.ComponentModel.Browsable(False)> Polozky = 4
 End Enum
 
 Public Enum eIDTlacitka

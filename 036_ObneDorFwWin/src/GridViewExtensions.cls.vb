@@ -40,7 +40,7 @@ Public Module GridViewExtensions
     ''' <summary>
     ''' V jednom riadku vrati vybrane Items z Gridu napr. SelectedItems(Of druhRiadkovPreGrid)(GridView1) ci uz (of String) ale v gride sa da aj kombinacia veci ako multiselect vo vybere.
     ''' </summary>
-    Public Function GetSelectedItems(Of T)(gridView As GridView) As IReadOnlyCollection(Of T)
+    <System.Runtime.CompilerServices.Extension> Public Function GetSelectedItems(Of T)(gridView As GridView) As IReadOnlyCollection(Of T)
         ' Items follow the GetSelectedRows order; a row that is not a T makes Cast throw
         ' InvalidCastException.
         Return gridView.GetSelectedRows().[Select](Function(index) gridView.GetRow(index)).Cast(Of T)().ToList()

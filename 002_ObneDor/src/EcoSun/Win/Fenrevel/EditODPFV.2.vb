@@ -11,7 +11,7 @@ Namespace EcoSun.Win.Fenrevel
 
         Private PovodnyStavObjednavky As tDokladOPF.eStavObjednavky = 0
 
-        Private ReadOnly _HodnotyPredvolenejOrganizacie As New Dictionary(Of String, (Hodnota As Object, DefaultHodnota As Object))
+        Private ReadOnly _HodnotyPredvolenejOrganizacie As New Dictionary(Of String, (objAktualna As Object, objPovodna As Object))
 
         Public Sub New()
             InitializeComponent()

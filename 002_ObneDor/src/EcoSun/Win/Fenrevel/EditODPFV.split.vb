@@ -339,7 +339,7 @@ Namespace EcoSun.Win.Fenrevel
             Dim polia = {NameOf(tOrganizacia.OrganizaciaNazov),
                          NameOf(tDoklad.FakturacnaAdresa),
                          NameOf(tDoklad.AdresaDorucenia),
-                         NameOf(tOrganizacia.BankovyUcet),
+                         NameOf(tDoklad.BankovyUcet),
                          NameOf(tDoklad.Partner),
                          NameOf(tDoklad.Osoba),
                          NameOf(tDoklad.DokladMail),
@@ -355,7 +355,7 @@ Namespace EcoSun.Win.Fenrevel
                          "LinkaVarA",
                          "PoradieVarA",
                          NameOf(tDokladOBJ.StavOBJ),
-                         NameOf(tOrganizacia.CisloOP)}
+                         NameOf(tDoklad.CisloOP)}
 
             ' Snapshot taken before the organisation changes, so the values can be restored later.
             Dim hodnoty = polia.ToDictionary(Function(pole) pole, Function(pole) doklad.GetMemberValue(pole))

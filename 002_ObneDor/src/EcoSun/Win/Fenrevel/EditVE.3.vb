@@ -105,7 +105,7 @@ Partial Public Class EditVE
 
         ' Masks out only this one flag, so other disabled-control bits set in EDP do not lock the
         ' delivery address.
-        If (EDP.DisabledUiControls And ObneDor.Fw.Data.DisabledUiControls.DisabledCiastkovyAdresaDorucenia) = ObneDor.Fw.Data.DisabledUiControls.DisabledCiastkovyAdresaDorucenia Then
+        If (EDP.DisabledUiControls And DisabledUiControls.DisabledCiastkovyAdresaDorucenia) = DisabledUiControls.DisabledCiastkovyAdresaDorucenia Then
             BGridLookUpEditXnoAdresaDorucenia.ReadOnly = True
         End If
     End Sub

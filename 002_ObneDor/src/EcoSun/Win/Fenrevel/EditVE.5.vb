@@ -206,7 +206,7 @@ Partial Public Class EditVE
         Dim Zobrazovane = DajZakazkyZPoloziekNaZobrazenie().ToList()
         If Zobrazovane.Count > 0 Then
             Dim kScope = SpolFunES.GetDisplayMemberPripad(AplikaciaData)
-            e.DisplayText = String.Join(", ", Zobrazovane.Select(Function(p) kScope(p)))
+            e.DisplayText = String.Join(", ", Zobrazovane.Select(Function(p) CStr(p.GetMemberValue(kScope))))
         End If
 
     End Sub

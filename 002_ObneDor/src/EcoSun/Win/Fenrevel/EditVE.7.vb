@@ -41,7 +41,7 @@ Namespace EcoSun.Win.Fenrevel
             If doklad IsNot Nothing AndAlso CType(doklad, tDokladFS).FA Then
                 If CType(doklad, tDokladFS).Objednavky IsNot Nothing AndAlso CType(doklad, tDokladFS).Objednavky.Count > 0 Then
                     Dim objednavka As tDokladODPFV = CType(doklad, tDokladFS).Objednavky(0).objednavka
-                    If objednavka IsNot Nothing AndAlso objednavka.Zdroj = eZdroj.BaseLinker Then
+                    If objednavka IsNot Nothing AndAlso objednavka.Zdroj = eZdrojOBJD.BASE Then
 
                         Using baseLinkerApi As New BaseLinker(Me.ADE)
 

@@ -9,7 +9,7 @@ Namespace EcoSun.Win.Fenrevel
 ''' property access throws before that file is created.
 ''' </summary>
 Module ExportToXmlExtensions
-    Public Sub ExportToHydrosXml(items As IEnumerable(Of tDokladOVPFD), pathName As String)
+    <System.Runtime.CompilerServices.Extension> Public Sub ExportToHydrosXml(items As IEnumerable(Of tDokladOVPFD), pathName As String)
         Dim xDocument = New XDocument(New XDeclaration("1.0", "utf-8", Nothing))
         ' Every item must be a tDokladOPF and every line in Polozky a tPolOPF; otherwise the cast
         ' throws InvalidCastException and no file is written.
@@ -37,7 +37,7 @@ Module ExportToXmlExtensions
     ''' vlastnaOrganizacia is the buyer party, and the document's Organizacia is the supplier party.
     ''' Each order gets its own file.
     ''' </summary>
-    Public Sub ExportToEDIXML(items As IEnumerable(Of tDokladOVPFD), pathName As String, vlastnaOrganizacia As tOrganizacia)
+    <System.Runtime.CompilerServices.Extension> Public Sub ExportToEDIXML(items As IEnumerable(Of tDokladOVPFD), pathName As String, vlastnaOrganizacia As tOrganizacia)
         ' Orders are written one at a time, so if a later order throws, the files for earlier
         ' orders are already on disk.
         For Each o In items

@@ -154,7 +154,7 @@ Namespace EcoSun.Win.Fenrevel
 
                             For Each polozka In zRozdelovaniaVyhodenePolozky
                                 Dim sourcePosition = uow1.GetObjectByKey(Of tPolFS)(polozka.Oid)
-                                Dim newPosition = sourcePosition.Kopia()
+                                Dim newPosition = CType(sourcePosition.Kopia(), tPolFS)
                                 newPosition.DokladFS = zkopirovanyDoklad
                                 NastavMnozstvaRozdelenejPolozky(newPosition, polozka.Vydaj, polozka.Vydaj_mj, polozka.Balenie)
 
@@ -264,7 +264,7 @@ Namespace EcoSun.Win.Fenrevel
                                 mnozstvoBalenie = If(celyZvysok, zostavaRozdelitBalenie, dostupneMnozstvo * (polozka.Balenie / polozka.Vydaj))
 
                                 Dim sourcePosition = uow2.GetObjectByKey(Of tPolFS)(polozka.Oid)
-                                Dim newPosition = sourcePosition.Kopia()
+                                Dim newPosition = CType(sourcePosition.Kopia(), tPolFS)
                                 newPosition.DokladFS = cielovyDoklad
                                 NastavMnozstvaRozdelenejPolozky(newPosition, dostupneMnozstvo, skladoveMnozstvo, mnozstvoBalenie)
 
@@ -796,14 +796,14 @@ Namespace EcoSun.Win.Fenrevel
         ''' Marks with X the warehouse cards of every catalog whose cards are all Neplatna, and with
         ''' oznAjKat the catalog as well. A catalog that has any other card is left unmarked.
         ''' </summary>
-        Public Shared Sub OznacNeplatneKatalogoveKarty(upgk As uPanelGridKatalog, uow As UnitOfWorkEcoSun, oznAjKat As Boolean, zrusitPriznakXNaOstatnych As Boolean)
+        Public Shared Sub OznacNeplatneKatalogoveKarty(upgk As uPanelGrid, uow As UnitOfWorkEcoSun, oznAjKat As Boolean, zrusitPriznakXNaOstatnych As Boolean)
 
             Fw.Win.Info.Cakaj(True, "Označujem katalógové karty!")
 
             zrusitPriznakXNaOstatnych = False 'OASD-6291
 
             Dim lTkartaSkladovaQuery = From b As tKartaSkladova In uow.Query(Of tKartaSkladova)()
-                                       Where b.PlatnostKarty = ePlatnostKarty.Neplatna
+                                       Where b.PlatnostKarty = ePlatnostKarty.NeplatnaKarta
                                        Select b
 
             Dim lTkartaSkladovaList As List(Of tKartaSkladova) = lTkartaSkladovaQuery.ToList
@@ -829,7 +829,7 @@ Namespace EcoSun.Win.Fenrevel
                 End If
 
                 For Each lSkladovaKartaItem As tKartaSkladova In lTkartaSkladovaListPlatnase
-                    If lSkladovaKartaItem.PlatnostKarty <> ePlatnostKarty.Neplatna Then
+                    If lSkladovaKartaItem.PlatnostKarty <> ePlatnostKarty.NeplatnaKarta Then
                         lOznacitVsetkySkladoveKarty = True
                     End If
                 Next
@@ -1292,9 +1292,9 @@ Namespace EcoSun.Win.Fenrevel
                     Dim msgText = ZamokDokladu(in_UOW, trueObject.Oid, objectType)
 
                     Select Case msgText
-                        Case EnumOznamZamykania.NeuzamknutDoklad
+                        Case EnumOznamZamykania.Neúspešné_uzamknutie
                             lResultNO += 1
-                        Case EnumOznamZamykania.HlasitAUzamknutDokladAProtidoklad, EnumOznamZamykania.HlasitAUzamknutDoklad
+                        Case EnumOznamZamykania.Doklad_aj_protidoklad_uzamknuty, EnumOznamZamykania.Doklad_Uzamknuty
                             lResultYES += 1
                     End Select
                 Next
@@ -1324,13 +1324,13 @@ Namespace EcoSun.Win.Fenrevel
                     Dim msgText = ZrusenieZamkuDokladu(in_uow, trueObject.Oid, objectType)
 
                     Select Case msgText
-                        Case EnumOznamZamykania.NeodomknitDoklad
+                        Case EnumOznamZamykania.Neúspečné_odomknutie
                             Info.Vystraha("Neúspešné odomknutie dokladu!")
-                        Case EnumOznamZamykania.OdomknitDoklad
+                        Case EnumOznamZamykania.Doklad_Odomknuty
                             Info.Oznam("Doklad odomknutý.")
-                        Case EnumOznamZamykania.OdomknitDokladAProtidoklad
+                        Case EnumOznamZamykania.Doklad_aj_protidoklad_odomknuty
                             Info.Oznam("Doklad a protidoklad odomknutý.")
-                        Case EnumOznamZamykania.ZrusenieZamkuNeopravnene
+                        Case EnumOznamZamykania.Nepovolené_Zrusenie_Zamku
                             Info.Vystraha("Na zrušenie zámku dokladu používateľa nemáte oprávnenie!")
                     End Select
 

@@ -276,9 +276,9 @@ Public Class uPanelGridCP
                         ' Only these document types have an edit form here. For any other type
                         ' nothing opens.
                         Select Case Me.VybranyTypDokladu
-                            Case eVytvoritTypDokladu.eFakturuODP, eVytvoritTypDokladu.eFakturuZalohy
+                            Case eVytvoritTypDokladu.Objednavku, eVytvoritTypDokladu.Objednavka_PF
                                 lformular = New EditODPFV(lparam)
-                            Case eVytvoritTypDokladu.eVPne, eVytvoritTypDokladu.eVPzui, eVytvoritTypDokladu.eVNde
+                            Case eVytvoritTypDokladu.Dodak, eVytvoritTypDokladu.Dodak_FA, eVytvoritTypDokladu.Fakturu
                                 lformular = New EditVE(lparam)
                         End Select
 

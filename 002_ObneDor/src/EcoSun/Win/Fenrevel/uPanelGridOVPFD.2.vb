@@ -171,7 +171,7 @@ Namespace EcoSun.Win.Fenrevel
             ElseIf Not e.Control And Not e.Alt And Not e.Shift Then
                 Select Case e.KeyCode
                     Case Keys.F6
-                        If BarButtonItemSaldo.Enabled Then urobUhraduSaldo(eAkeSaldo.PrijataUhrada)
+                        If BarButtonItemSaldo.Enabled Then urobUhraduSaldo(eAkeSaldo.Úhrada)
                     Case Keys.O
                         ' Plain O prints to a newly chosen printer (NovaTlaclaren); Alt+O reprints
                         ' to the same printer (RovnakaTlaclaren).
@@ -280,7 +280,7 @@ Namespace EcoSun.Win.Fenrevel
                 GridView.RefreshRow(GridView.FocusedRowHandle)
                 RefreshGrid()
             Else
-                If CoRobit = eAkeSaldo.PrijataUhrada Then
+                If CoRobit = eAkeSaldo.Úhrada Then
                     Info.Vystraha("Úhradu je možné pridať len k predfaktúre.")
                 Else
                     Info.Vystraha("Saldo je možné zobraziť len k predfaktúre.")
@@ -289,7 +289,7 @@ Namespace EcoSun.Win.Fenrevel
         End Sub
 
         Private Sub BarButtonItemUhrada_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemUhrada.ItemClick
-            urobUhraduSaldo(eAkeSaldo.PrijataUhrada)
+            urobUhraduSaldo(eAkeSaldo.Úhrada)
         End Sub
 
         Private Sub BarButtonItemSaldo_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemSaldo.ItemClick

@@ -360,7 +360,7 @@ Partial Public Class uPanelGridOVPFD
         ' Finally restores the cursor even when the export throws.
         Me.Cursor = Cursors.WaitCursor
         Try
-            qOz.Cast(Of tDokladOVPFD).ExportToVelnezaXml(nastOasisGlobal.ZatazenkaCesta)
+            qOz.Cast(Of tDokladOVPFD).ExportToHydrosXml(nastOasisGlobal.ZatazenkaCesta)
         Finally
             Me.Cursor = Cursors.Default
         End Try

@@ -907,7 +907,7 @@ Public Class uPanelGridObjednavkyFS
         Dim ObjednavkyFS As XPCollectionSun = Nothing
         ' A collective purchase invoice settles the orders of its delivery notes as well as its
         ' own linked orders.
-        If pFaVysporiadanie.TypZbernehoDokladu = eTypZbernyDoklad.ZberNakupov Then
+        If pFaVysporiadanie.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA Then
             ObjednavkyFS = DajObjednavkyZberFa(pFaVysporiadanie)
         End If
 
@@ -1085,10 +1085,10 @@ Public Class uPanelGridObjednavkyFS
                 uch.OidZdroj = pFaVysporiadanie.Oid
                 uch.Tabulka = pFaVysporiadanie.GetType.ToString
                 uch.RokZdroja = pFaVysporiadanie.AplikaciaDataEcoSun.ROT.AppRok.Rok
-                uch.Typ = eSaldoPolTyp.Vuhrada
+                uch.Typ = eSaldoPolTyp.Úhrada
                 uch.Datum = vysporiadanie.Datum
                 uch.Uhrada = vysporiadanie.Amount
-                uch.FormaUhrady = eFormaUhrady.Vysporiadanie
+                uch.FormaUhrady = eFormaUhrady.ZauctPreddavku
                 uch.DruhDokladu = pFaVysporiadanie.DruhUctDokladu
                 uch.CisloDokladu = CType(pFaVysporiadanie, tDokladFS).CisloFa
                 uch.Ucet = vysporiadanie.Payment.Saldo.Ucet
@@ -1142,7 +1142,7 @@ Public Class uPanelGridObjednavkyFS
 
             ' The invoice is committed first, then every other collected unit of work.
             pFaVysporiadanie.SaveAndCommit()
-            For Each uow In listUnitOfWork
+            For Each uow As UnitOfWorkSun In listUnitOfWork
                 uow.CommitChanges()
             Next
 

@@ -247,9 +247,9 @@ Public Class uPanelGridPDFV
         Dim lfilter As CriteriaOperator = Nothing
         typVyberuzm = typVyberu
         If typVyberu = eTpoh.VyberUhradyOP Then
-            lfilter = CriteriaOperator.Parse("SumaPrePreddavok <> ? and Saldo.Typ=? and (Preddavok = ? or isnull(Preddavok)) and Typ = ? and (NeponukatDoPreddavku = ? or  isnull(NeponukatDoPreddavku)) ", 0, eTypNorritec.Odberatelia, False, eSaldoPolTyp.Úhrada, False)
+            lfilter = CriteriaOperator.Parse("SumaPrePreddavok <> ? and Saldo.Typ=? and (Preddavok = ? or isnull(Preddavok)) and Typ = ? and (NeponukatDoPreddavku = ? or  isnull(NeponukatDoPreddavku)) ", 0, eTypNorritec.Pohľadávky, False, eSaldoPolTyp.Úhrada, False)
         ElseIf typVyberu = eTpoh.vyberUhradyoPF Then
-            lfilter = CriteriaOperator.Parse("SumaPrePreddavok <> ? and Saldo.Typ=? and (Preddavok = ? or isnull(Preddavok)) and Typ = ? and (NeponukatDoPreddavku = ? or  isnull(NeponukatDoPreddavku))", 0, eTypNorritec.Dodavatelia, False, eSaldoPolTyp.Úhrada, False)
+            lfilter = CriteriaOperator.Parse("SumaPrePreddavok <> ? and Saldo.Typ=? and (Preddavok = ? or isnull(Preddavok)) and Typ = ? and (NeponukatDoPreddavku = ? or  isnull(NeponukatDoPreddavku))", 0, eTypNorritec.Záväzky, False, eSaldoPolTyp.Úhrada, False)
         End If
 
 
