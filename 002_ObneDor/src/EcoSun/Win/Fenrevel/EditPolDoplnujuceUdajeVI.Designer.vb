@@ -60,7 +60,7 @@ Partial Class EditPolDoplnujuceUdajeVI
         Me.bSimpleButtonVyrobneCisla = New ObneDor.Fw.Win.bSimpleButton()
         Me.BCalcEditKusyMJ = New ObneDor.Fw.Win.bCalcEdit()
         Me.lblMJ = New ObneDor.Fw.Win.bLabel()
-        Me.bSearchLookUpEditZakazka = New ObneDor.EcoSun.Win.Fenrevel.bSearchLookUpEditLinqPripad()
+        Me.bSearchLookUpEditZakazka = New ObneDor.EcoSun.Win.bSearchLookUpEditLinqPripad()
         Me.BSearchLookUpEditLinq1View = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.BCalcEditCena = New ObneDor.EcoSun.Win.Fenrevel.bCalcEditPC()
         Me.bLayTagNum1 = New ObneDor.Fw.Win.bLayoutControlItem()

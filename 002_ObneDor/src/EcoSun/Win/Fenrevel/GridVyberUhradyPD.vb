@@ -42,12 +42,12 @@ Public Class GridVyberUhradyPD
         uow = CType(lZdrojUOW, UnitOfWorkEcoSun)
         ' Any other type keeps the designer's name, caption and empty DC_Postfix.
         Select Case typ
-            Case eTpoh.FaPD
+            Case eTpoh.PDFD
                 Me.Name = "GridUhrPDFD"
                 Me.Text = "Výber úhrady na preddavkovú faktúru došlu"
                 oUPanelGridSaldoPol.DC_Postfix = "PDFD_Vyber"
 
-            Case eTpoh.FaPV
+            Case eTpoh.PDFV
                 Me.Name = "GridUhrPDFV"
                 Me.Text = "Výber úhrady na preddavkovú faktúru vystavenú"
                 oUPanelGridSaldoPol.DC_Postfix = "PDFV_Vyber"

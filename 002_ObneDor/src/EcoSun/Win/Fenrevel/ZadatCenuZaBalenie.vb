@@ -19,7 +19,7 @@ Public Class ZadatCenuZaBalenie
         ' whichever price column that editor is bound to.
         PoleCena = Editor.DataBindings.Item(0).BindingMemberInfo.BindingField
 
-        If EditPolForm.EditPolozka.MJPV?.Typ = eTypMJ.Bezna Then
+        If EditPolForm.EditPolozka.MJPV?.Typ = eTypMJ.MJ Then
             layCena.Text = "Cena za " & EditPolForm.EditPolozka.SkladKarta?.Katalog.MJ.Nazov
         Else
             layCena.Text = "Cena za " & EditPolForm.EditPolozka.MJPV?.MJ?.Nazov

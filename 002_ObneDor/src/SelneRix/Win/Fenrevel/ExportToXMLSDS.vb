@@ -218,7 +218,7 @@ Public Class ExportToXmlSDS
         ' The pickup date is always the export day, in dd.MM.yyyy form.
         lXml.SetElementValueByParentPath("//ArrayOfPackage/Package", "Package", pocetKodov, 0, "pickUpDate", Now.Date.ToString("dd.MM.yyyy"))
         'udaje o dobierke
-        If riadokHeader.FormaUhrady = eFormaUhrady.eDobierkou Then
+        If riadokHeader.FormaUhrady = eFormaUhrady.DOB Then
             ' The services/COD block exists only for cash-on-delivery notes. The amount is the
             ' note total, the currency is always EUR and varCode is the invoice number. This
             ' requires the note to be a tDokladFS.
