@@ -227,11 +227,14 @@ Public Class _frmEditDetail
         End Get
     End Property
 
-    ''' <summary>The grid panel the form was opened from.</summary>
-    Public ReadOnly Property ParentPanel As uPanelGrid
+    ''' <summary>The grid panel the form was opened from (set after construction by 002's uPanelGridPolozky: kept in EDP.PanelGrid).</summary>
+    Public Property ParentPanel As uPanelGrid
         Get
             Return PanelGridParent
         End Get
+        Set(value As uPanelGrid)
+            If EDP IsNot Nothing Then EDP.PanelGrid = value
+        End Set
     End Property
 
     ''' <summary>The form's bar manager (editors use it as their MenuManager).</summary>

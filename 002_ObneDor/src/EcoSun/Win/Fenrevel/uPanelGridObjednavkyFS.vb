@@ -225,9 +225,9 @@ Public Class uPanelGridObjednavkyFS
                     If ParentDokladFS.MaNapojenePol Or Not MajuSpolocnePol(Me.ParentDokladFS, ZoznamObjednavok) Then
                         'Napojenie samotné
                         If oAplikaciaData.SpolocneAppData.DebugVybavObjednavky Then
-                            ParentDokladFS.NapojObjednavky(vybraneObjednavky, eSposobNapojeniaObj.KopiaPolozky, eSposobOceneniaPoloziekObj.Objednavka, eSposobUplateniaZliav.NeUplatňovať) '  s prevodom suborov
+                            ParentDokladFS.NapojObjednavky(vybraneObjednavky, eSposobNapojeniaObj.KopiaPolozky, eSposobOceneniaPoloziekObj.PodlaOBJ, eSposobUplateniaZliav.NeUplatňovať) '  s prevodom suborov
                         Else
-                            NapojObjednavkyNaFA(ParentDokladFS, vybraneObjednavky, eSposobNapojeniaObj.KopiaPolozky, eSposobOceneniaPoloziekObj.Objednavka, eSposobUplateniaZliav.NeUplatňovať) '  s prevodom suborov
+                            NapojObjednavkyNaFA(ParentDokladFS, vybraneObjednavky, eSposobNapojeniaObj.KopiaPolozky, eSposobOceneniaPoloziekObj.PodlaOBJ, eSposobUplateniaZliav.NeUplatňovať) '  s prevodom suborov
                         End If
                     Else
                         ' Reached when the document has no linked items yet but shares a catalogue
@@ -544,7 +544,7 @@ Public Class uPanelGridObjednavkyFS
 
         If lobjemp IsNot Nothing Then
             If ParentDokladFS.ObjUzVybrana(lobjemp) = False Then
-                ParentDokladFS.PriradObjednavku(lobjemp, lVyberObj, False, False, CType(CInt(zlucitPol), eSposobNapojeniaObj), eSposobOceneniaPoloziekObj.Objednavka, eSposobUplateniaZliav.NeUplatňovať, Nothing, False, Nothing, False, False)
+                ParentDokladFS.PriradObjednavku(lobjemp, lVyberObj, False, False, CType(CInt(zlucitPol), eSposobNapojeniaObj), eSposobOceneniaPoloziekObj.PodlaOBJ, eSposobUplateniaZliav.NeUplatňovať, Nothing, False, Nothing, False, False)
                 ParentDokladFS.VybavovalObj = True
             End If
         End If

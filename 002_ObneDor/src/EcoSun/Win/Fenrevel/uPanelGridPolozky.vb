@@ -210,14 +210,14 @@ Partial Public Class uPanelGridPol
         Dim lZakazEdit = ZakazEdit
 
         Using lUow = New UnitOfWorkEcoSun(Me.oAplikaciaData)
-            Dim lEditParams = New EditDetailParametre() With {.TypEditForm = GetType(Fenrevel.FormDoplnenieUdajovPol), .EditMod = EditMod.EmEdit, .AplikaciaWin = Me.oAplikaciaWin,
+            Dim lEditParams = New EditDetailParametre() With {.TypEditForm = GetType(FormDoplnenieUdajovPol), .EditMod = EditMod.EmEdit, .AplikaciaWin = Me.oAplikaciaWin,
                 .Uow = lUow, .UseMyUow = True, .EditObjectType = GetType(tPol), .EditObject = lUow.GetObjectByOid(Of tPol)(Me.EditPolozka),
                 .ParentObject = lUow.GetObjectByOid(Of tDoklad)(Me.EditDoklad), .Commit = True, .DetailMember = DetailMember}
 
             Try
                 Dim lFormDoplnenieUdajov = New FormDoplnenieUdajovPol(lEditParams) With {.ParentPanel = Me}
 
-                EditForm = GetType(Fenrevel.FormDoplnenieUdajovPol)
+                EditForm = GetType(FormDoplnenieUdajovPol)
                 ZakazEdit = False
                 lFormDoplnenieUdajov.ShowDialog()
 

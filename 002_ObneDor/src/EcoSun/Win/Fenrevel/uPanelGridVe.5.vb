@@ -137,7 +137,7 @@ Partial Public Class uPanelGridVe
         Else
           ' Each document is checked separately, so a document that fails a check is skipped and
           ' the loop carries on with the rest.
-          For Each oid In oznacene
+          For Each oid As Guid In oznacene
             GLS_TlacStitku(gloConnect, uow, oid)
           Next
         End If

@@ -286,7 +286,7 @@ Namespace EcoSun.Win.Fenrevel
             ' If the focused object is not a tKarta or has no catalog, Nothing is passed as the
             ' tree root.
             Dim lFormStromKarty As New GridStromKarty(oAplikaciaWin, GetType(tKatalog), CType(CType(FocusedObject, tKarta)?.Katalog, IStromKategorii),
-                                                      Me, eRezimPaneluStromKat.Editacny, FocusedObject.Oid, "")
+                                                      Me, eRezimPaneluStromKat.Zaznam, FocusedObject.Oid, "")
             lFormStromKarty.ShowDialogSun(Me)
 
         End Sub
@@ -300,7 +300,7 @@ Namespace EcoSun.Win.Fenrevel
             Dim lFocusedOid As Guid = If(FocusedObject Is Nothing, Guid.Empty, FocusedObject.Oid)
 
             Dim lFormStromKarty As New GridStromKarty(oAplikaciaWin, GetType(tKatalog), CType(CType(FocusedObject, tKarta)?.Katalog, IStromKategorii),
-                                                      Me, eRezimPaneluStromKat.Filtracny, lFocusedOid, "Katalog.StromKategoriiOid")
+                                                      Me, eRezimPaneluStromKat.Filter, lFocusedOid, "Katalog.StromKategoriiOid")
             lFormStromKarty.ShowDialogSun(Me)
 
         End Sub
