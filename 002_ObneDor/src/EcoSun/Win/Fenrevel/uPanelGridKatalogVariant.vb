@@ -52,7 +52,7 @@ Public Class uPanelGridKatalogVariant
 
     Private Sub uPanelGridKatalogVariant_PredEditForm(ByVal EditMod As EditMod, ByRef nespusti As Boolean) _
         Handles Me.PredEditForm
-        If CType(ParentObject, tKatalog).VariantTyp = tKatalog.eVariantTyp.VariantnaKarta Then
+        If CType(ParentObject, tKatalog).VariantTyp = tKatalog.eVariantTyp.Variant Then
             Info.Zakaz("K variantným kartám nie je možné dopisovať varianty")
             nespusti = True
         End If

@@ -26,7 +26,7 @@ Partial Class uPanelKatalogVykonNorm
         Me.components = New System.ComponentModel.Container()
         Me.BLayoutControlKatalogVykonNorm = New ObneDor.Fw.Win.bLayoutControl()
         Me.BCalcEditTolerancia = New ObneDor.Fw.Win.bCalcEdit()
-        Me.UPanelGridVykonovaNorma1 = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridVykonovaNorma()
+        Me.UPanelGridVykonovaNorma1 = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridVykonovaNorma()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItem24 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()

@@ -442,13 +442,13 @@ Public Class EditKatalogKarta
     Public Sub ShownCharakter()
         If Me.Charakter = eCharakter.Karta Then
             Select Case DirectCast(Me.EditObject, tKarta).Katalog.Charakter
-                Case eCharakterKarty.Skladovy
+                Case eCharakterKarty.Skladová
                     Me.LokalCharakter = eCharakter.Skladova
-                Case eCharakterKarty.Obalovy
+                Case eCharakterKarty.Obal
                     Me.LokalCharakter = eCharakter.Obalova
-                Case eCharakterKarty.Komisny
+                Case eCharakterKarty.Komis
                     Me.LokalCharakter = eCharakter.Komisna
-                Case eCharakterKarty.Neskladovy
+                Case eCharakterKarty.Neskladová
                     Me.LokalCharakter = eCharakter.Neskladova
             End Select
 
@@ -637,7 +637,7 @@ Public Class EditKatalogKarta
     Public Sub menimTypKart()
         If TypeOf (EditObject) Is tKartaSkladova OrElse TypeOf (EditObject) Is tKartaObal Then
 
-            If DirectCast(EditObject, tKarta).Typ = eTypKarty.Vyrobok And (ADE.Nastavenia.Global.FenrevelModulyVyroba Or ADE.Nastavenia.Global.FenrevelModulyRozsirenaVyroba) Then
+            If DirectCast(EditObject, tKarta).Typ = eTypKarty.Výrobok And (ADE.Nastavenia.Global.FenrevelModulyVyroba Or ADE.Nastavenia.Global.FenrevelModulyRozsirenaVyroba) Then
                 Me.BXtraTabPageKomponenty.PageVisible = True
                 Me.BXtraTabPageVyrobaSumar.PageVisible = True
             Else
@@ -807,7 +807,7 @@ Public Class EditKatalogKarta
                 End If
             End If
 
-            Dim existujuceMJ = katalog.Uow.FindObject(Of tMjPV)(CriteriaOperator.Parse($"{NameOf(tMjPV.Ean)} = ? And {NameOf(tMjPV.Typ)} = ?", katalog.EAN, eTypMJ.Hlavna))
+            Dim existujuceMJ = katalog.Uow.FindObject(Of tMjPV)(CriteriaOperator.Parse($"{NameOf(tMjPV.Ean)} = ? And {NameOf(tMjPV.Typ)} = ?", katalog.EAN, eTypMJ.MJ))
             If existujuceMJ IsNot Nothing Then
                 Return $"Duplicitný hlavný EAN (v EAN-och vedľajších merných jednotiek nájdená zhoda, katalóg: ""{existujuceMJ.Katalog.CisloNazov}"", balenie: ""{existujuceMJ.MJ.Kod}"")"
             End If
@@ -1131,7 +1131,7 @@ Public Class EditKatalogKarta
     Private Function ZobrazenieZalozkySPriemernymiCenami() As Boolean
         Dim Zobraz As Boolean = False
 
-        If Me.ObjektKatalog.Charakter = eCharakterKarty.Neskladovy Then
+        If Me.ObjektKatalog.Charakter = eCharakterKarty.Neskladová Then
             If Not Me.ObjektKatalog.KartaSkupina Is Nothing AndAlso Me.ObjektKatalog.KartaSkupina.PocitatPriemCenuNesklad Then
                 Zobraz = ADE.Nastavenia.GlobalOasis.ViacMJ
             Else
