@@ -61,8 +61,8 @@ Namespace EcoSun.Win.Fenrevel
             'vytvorenie objednavky z vyhladavania rezervacie
             If TypeOf EDP Is ParametreObjednavkyZRezervacie Then
                 'Nemozem vytvorit novy doklad lebo sa realne vytvara doklad, ktory je v DB
-                CType(Me.BarButtonItemNovy, Fw.Win.bBarButtonItem).Enabled = False
-                CType(Me.BarButtonItemNovy, Fw.Win.bBarButtonItem).Visibility = DevExpress.XtraBars.BarItemVisibility.Never
+                CType(Me.BarButtonItemNovy, DevExpress.XtraBars.BarButtonItem).Enabled = False
+                CType(Me.BarButtonItemNovy, DevExpress.XtraBars.BarButtonItem).Visibility = DevExpress.XtraBars.BarItemVisibility.Never
                 Me.UcStyriEditTlacitka1.DveTlacidla = True
                 Me.UcStyriEditTlacitka1.cmdDalsi.Enabled = False
             End If

@@ -120,11 +120,11 @@ Partial Public Class EditVE
         ' Nepouzivat stops, OpytatSa asks first, and AutomatVydatParagon continues without a
         ' prompt. Any other value also continues.
         Select Case ADE.Nastavenia.PocitacShop.PoUlozeni202
-            Case tNastaveniaShopPocitac.ePoUlozeni202.Nepouzivat 'nič sa nepopýta
+            Case tNastaveniaShopPocitac.ePoUlozeni202.Nevytvarat 'nič sa nepopýta
                 Exit Sub
-            Case tNastaveniaShopPocitac.ePoUlozeni202.OpytatSa
+            Case tNastaveniaShopPocitac.ePoUlozeni202.NaOtazku
                 If Not Info.Yn("Previesť doklad typu 202 do SHOP teraz?") Then Exit Sub
-            Case tNastaveniaShopPocitac.ePoUlozeni202.AutomatVydatParagon
+            Case tNastaveniaShopPocitac.ePoUlozeni202.Automaticky
                 'uzivatel nastavil, ze mu automaticky ma teraz prejst faktura zo 112 na 713 a 343.  
 
         End Select
