@@ -164,7 +164,7 @@ Partial Public Class uPanelGridVe
     End Sub
 
     Private Sub BarButtonItemImportFVEcoSunOnline_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemImportFVEcoSunOnline.ItemClick
-        SpolFunES.ImportEcoSunOnline(SpolFunES.eTypImportEcoSunOnline.Fakturacia, oAplikaciaWin)
+        SpolFunES.ImportEcoSunOnline(SpolFunES.eTypImportEcoSunOnline.FV, oAplikaciaWin)
     End Sub
 
     Private Sub BarButtonItemOdoslatEfaktury_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemOdoslatEfaktury.ItemClick

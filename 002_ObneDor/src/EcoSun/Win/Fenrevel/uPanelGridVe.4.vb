@@ -88,7 +88,7 @@ Partial Public Class uPanelGridVe
 
         ' With the internal SDS service only XML generation is offered; otherwise only the API
         ' items are. None of them apply when the SDS module is off.
-        Dim lJeSDS_Interne = (ADE.Nastavenia.GlobalOasis.SdsSluzba = eSdsSluzba.Interne)
+        Dim lJeSDS_Interne = (ADE.Nastavenia.GlobalOasis.SdsSluzba = eSdsSluzba.Xml)
         If ADE.Nastavenia.Global.FenrevelModulySDS Then
             BarSubItemSDS.Visibility = BarItemVisibility.Always
             BarButtonItemSDS_GenerovanieXML.Visibility = If(lJeSDS_Interne, BarItemVisibility.Always, BarItemVisibility.Never)
