@@ -116,7 +116,7 @@ Partial Public Class EditPolVE
             End If
         End If
         If AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Krupa Then
-            BoloStlacenePageUpDownKrupa(Not AplikaciaDataEcoSun.Nastavenia.GlobalOasis.PridatPolozkuEanSkladVydaj)
+            BoloStlacenePageUpDownCyrarel(Not AplikaciaDataEcoSun.Nastavenia.GlobalOasis.PridatPolozkuEanSkladVydaj)
             ' The handler is called directly to apply the initial state of the quantity-sale
             ' checkbox on load.
             BCheckEditMnozstevnyPredaj_EditValueChanged(BCheckEditMnozstevnyPredaj, New EventArgs)

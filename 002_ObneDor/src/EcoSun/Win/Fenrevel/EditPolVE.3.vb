@@ -269,12 +269,12 @@ Partial Public Class EditPolVE
 
         Select Case keyData
             Case Keys.PageUp
-                If AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Cyrarel Then
+                If AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Krupa Then
                     BoloStlacenePageUpDownCyrarel(True)
                     zmenaStrany = True
                 End If
             Case Keys.PageDown
-                If AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Cyrarel Then
+                If AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Krupa Then
                     BoloStlacenePageUpDownCyrarel(False)
                     zmenaStrany = True
                 End If

@@ -324,7 +324,7 @@ Namespace EcoSun.Win.Fenrevel
         If DokladyHelper.OverStorno(dokladVE) Then
           RobimStornoDokladuMinRok = True
           EditDokladMinRok = dokladVE
-          EditacnyFormularSpust()
+          EditacnyFormularSpust(EditMod.Novy)
         End If
       End If
     End Sub

@@ -58,7 +58,7 @@ Partial Public Class uPanelGridVe
             ' below replaces this one and keeps only records flagged as delivery notes or as
             ' invoices.
             objects = New XPCollectionSun(Uow, ObjectType, CriteriaOperator.Parse("OznacX=?", "X"))
-            If FaSkl = eFaSkl.DL Then
+            If FaSkl = eFaSkl.SKL Then
                 objects = New XPCollectionSun(Uow, ObjectType, CriteriaOperator.Parse("OznacX=? And DL=?", "X", True))
             End If
             If FaSkl = eFaSkl.FA Then
