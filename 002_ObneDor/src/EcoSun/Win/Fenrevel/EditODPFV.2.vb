@@ -116,7 +116,7 @@ Namespace EcoSun.Win.Fenrevel
                 Dim mnozstvoVMjPreObjednavku = mjPreObjednavky.PrepocitajMJ(pOPV.MnozstvoVKartovejMJ, True)
                 ' The unit's type decides whether the converted quantity goes to Vydaj or to
                 ' Balenie.
-                If mjPreObjednavky.Typ = eTypMJ.Vydaj Then
+                If mjPreObjednavky.Typ = eTypMJ.MJ Then
                     pol.Vydaj = mnozstvoVMjPreObjednavku
                 Else
                     pol.Balenie = mnozstvoVMjPreObjednavku
