@@ -216,8 +216,9 @@ Public Module SpolFun
 
     ''' <summary>Text editor bound to a member; 4 and 5 argument forms bind to the collection (or the object) given.</summary>
     Public Sub BindXpoTextEdit(ByVal lEdit As Object, ByVal lDataMember As String, ByVal lEditCollection As Object, Optional ByVal lEditObject As Object = Nothing,
-                                      Optional ByVal lMaxDlzka As Boolean = True)
+                                      Optional ByVal lMaxDlzka As Boolean = True, Optional ByVal bolReadOnly As Boolean = False)
         Naviaz(lEdit, "EditValue", If(lEditCollection, lEditObject), lDataMember)
+        If bolReadOnly AndAlso TypeOf lEdit Is BaseEdit Then CType(lEdit, BaseEdit).Properties.ReadOnly = True
         If lMaxDlzka AndAlso TypeOf lEdit Is TextEdit AndAlso TypeOf lEditObject Is XPObjectObneDor Then
             Dim o = CType(lEditObject, XPObjectObneDor)
             Try

@@ -351,7 +351,7 @@ namespace DevExpress.XtraLayout
         public LookAndFeel.UserLookAndFeel LookAndFeel { get; }
         public LayoutControlGroup Root { get => root ?? (Root = new LayoutControlGroup { Name = "Root" }); set { root = value; if (value != null) { value.Owner = this; LayoutGroupItemCollection.SetOwner(value, this); } RequestLayout(); } }
         public IEnumerable<BaseLayoutItem> Items2 => Root.AllItems();
-        public List<BaseLayoutItem> Items => new[] { (BaseLayoutItem)Root }.Concat(Root.AllItems()).ToList();
+        public ReadOnlyItemCollection Items => new ReadOnlyItemCollection(new[] { (BaseLayoutItem)Root }.Concat(Root.AllItems()));
         public HiddenItemsCollection HiddenItems { get; } = new HiddenItemsCollection();
         public OptionsView OptionsView { get; } = new OptionsView();
         public OptionsFocus OptionsFocus { get; } = new OptionsFocus();

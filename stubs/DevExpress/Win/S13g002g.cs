@@ -1,4 +1,6 @@
 // g002g: members 002's stock card panel (uPanelGridKarta, GridKarta) uses that the stand-in lacked (one small file, to keep merges apart).
+using System.Collections.Generic;
+using System.Linq;
 using System.Windows.Forms;
 namespace DevExpress.XtraBars
 {
@@ -25,5 +27,15 @@ namespace DevExpress.XtraGrid.Views.Base
     {
         /// <summary>Posts the active editor's value; a view without editors has none to post (ColumnView overrides it).</summary>
         public virtual bool PostEditor() => true;
+    }
+}
+namespace DevExpress.XtraLayout.Utils
+{
+    /// <summary>LayoutControl.Items, as DevExpress types it: the control's items (root first) with FindByName (002's uPanelPredajneCeny).</summary>
+    public partial class ReadOnlyItemCollection : List<BaseLayoutItem>
+    {
+        public ReadOnlyItemCollection(IEnumerable<BaseLayoutItem> items) : base(items) { }
+        /// <summary>The item of that name, or null.</summary>
+        public BaseLayoutItem FindByName(string name) => this.FirstOrDefault(x => x.Name == name);
     }
 }

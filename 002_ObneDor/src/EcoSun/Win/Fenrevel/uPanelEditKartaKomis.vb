@@ -29,10 +29,10 @@ Public Class uPanelEditKartaKomis
         If CType(FormKatalog.AplikaciaData, AplikaciaDataEcosun).Licencie.AppJU Then
             SimpleLabelItem1.Text = "Pohyb PD"
             SpolFun.BindXpoLookupView(BLookUpEditXpcUcetSkladovy, "DruhPohybu",
-                                      DataSpolFun.GetView(Of tPohybCleneniePenaznyDennik)(ObjectKarta.Uow, CriteriaOperator.Parse($"{NameOf(tPohybCleneniePenaznyDennik.PV)} = ?", eJUPV.Prijem), Nothing),
+                                      DataSpolFun.GetView(Of tPohybCleneniePenaznyDennik)(ObjectKarta.Uow, CriteriaOperator.Parse($"{NameOf(tPohybCleneniePenaznyDennik.PV)} = ?", eJUPV.Príjem), Nothing),
                                       "PohybCleneniePrijem!", {NameOf(tPohybCleneniePenaznyDennik.DruhPohybu), NameOf(tPohybCleneniePenaznyDennik.NazovPohybu)}, ObjectKarta, 0, -1, "EditValueObject")
             SpolFun.BindXpoLookupView(BLookUpEditXpcUcetObstarania, "DruhPohybu",
-                                      DataSpolFun.GetView(Of tPohybCleneniePenaznyDennik)(ObjectKarta.Uow, CriteriaOperator.Parse($"{NameOf(tPohybCleneniePenaznyDennik.PV)} = ?", eJUPV.Vydaj), Nothing),
+                                      DataSpolFun.GetView(Of tPohybCleneniePenaznyDennik)(ObjectKarta.Uow, CriteriaOperator.Parse($"{NameOf(tPohybCleneniePenaznyDennik.PV)} = ?", eJUPV.Výdaj), Nothing),
                                       "PohybClenenieVydaj!", {NameOf(tPohybCleneniePenaznyDennik.DruhPohybu), NameOf(tPohybCleneniePenaznyDennik.NazovPohybu)}, ObjectKarta, 0, -1, "EditValueObject")
             LayoutControlItemUcetSkladovy.Text = "Príjem"
             LayoutControlItemUcetObstarania.Text = "Výdavok"

@@ -14,7 +14,7 @@ Public Class uPanelEditKartaObal
     ''' </summary>
     Private ReadOnly Property ObjectKarta() As ObneDor.EcoSun.Data.tKartaObal
         Get
-            Return CType(FormKatalog.EditObject, SelneRix.Data.tKartaObal)
+            Return CType(FormKatalog.EditObject, EcoSun.Data.tKartaObal)
         End Get
     End Property
 
@@ -26,16 +26,16 @@ Public Class uPanelEditKartaObal
         '#############################################################
         'analytika na základe aplikácie
         '#############################################################
-        If CType(FormKatalog.AplikaciaData, SelneRix.Data.AplikaciaDataSelnerix).Licencie.AppJU Then
+        If CType(FormKatalog.AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).Licencie.AppJU Then
             ' With the AppJU licence the account editors are reused for cash-book movements. The
             ' "Skladový" editor holds income movements and the "Obstarania" editor holds expense
             ' movements.
             SimpleLabelItem1.Text = "Pohyb PD"
             ' Binds to PohybCleneniePrijem rather than UcetSkladovy, and lists only movements
             ' whose PV is Prijem.
-            SpolFun.BindXpoLookupView(BLookUpEditXpcUcetSkladovy, NameOf(SelneRix.Data.tPohybCleneniePenaznyDennik.DruhPohybu), DataSpolFun.GetView(Of SelneRix.Data.tPohybCleneniePenaznyDennik)(ObjectKarta.Uow, CriteriaOperator.Parse(NameOf(SelneRix.Data.tPohybCleneniePenaznyDennik.PV) + " = ?", SelneRix.Data.eJUPV.Prijem)), "PohybCleneniePrijem!", {NameOf(SelneRix.Data.tPohybCleneniePenaznyDennik.DruhPohybu), NameOf(SelneRix.Data.tPohybCleneniePenaznyDennik.NazovPohybu)}, ObjectKarta)
+            SpolFun.BindXpoLookupView(BLookUpEditXpcUcetSkladovy, NameOf(EcoSun.Data.tPohybCleneniePenaznyDennik.DruhPohybu), DataSpolFun.GetView(Of EcoSun.Data.tPohybCleneniePenaznyDennik)(ObjectKarta.Uow, CriteriaOperator.Parse(NameOf(EcoSun.Data.tPohybCleneniePenaznyDennik.PV) + " = ?", EcoSun.Data.eJUPV.Príjem)), "PohybCleneniePrijem!", {NameOf(EcoSun.Data.tPohybCleneniePenaznyDennik.DruhPohybu), NameOf(EcoSun.Data.tPohybCleneniePenaznyDennik.NazovPohybu)}, ObjectKarta)
             ' Binds to PohybClenenieVydaj, and lists only movements whose PV is Vydaj.
-            SpolFun.BindXpoLookupView(BLookUpEditXpcUcetObstarania, NameOf(SelneRix.Data.tPohybCleneniePenaznyDennik.DruhPohybu), DataSpolFun.GetView(Of SelneRix.Data.tPohybCleneniePenaznyDennik)(ObjectKarta.Uow, CriteriaOperator.Parse(NameOf(SelneRix.Data.tPohybCleneniePenaznyDennik.PV) + " = ?", SelneRix.Data.eJUPV.Vydaj)), "PohybClenenieVydaj!", {NameOf(SelneRix.Data.tPohybCleneniePenaznyDennik.DruhPohybu), NameOf(SelneRix.Data.tPohybCleneniePenaznyDennik.NazovPohybu)}, ObjectKarta)
+            SpolFun.BindXpoLookupView(BLookUpEditXpcUcetObstarania, NameOf(EcoSun.Data.tPohybCleneniePenaznyDennik.DruhPohybu), DataSpolFun.GetView(Of EcoSun.Data.tPohybCleneniePenaznyDennik)(ObjectKarta.Uow, CriteriaOperator.Parse(NameOf(EcoSun.Data.tPohybCleneniePenaznyDennik.PV) + " = ?", EcoSun.Data.eJUPV.Výdaj)), "PohybClenenieVydaj!", {NameOf(EcoSun.Data.tPohybCleneniePenaznyDennik.DruhPohybu), NameOf(EcoSun.Data.tPohybCleneniePenaznyDennik.NazovPohybu)}, ObjectKarta)
             LayoutControlItemUcetSkladovy.Text = "Príjem"
             LayoutControlItemUcetObstarania.Text = "Výdavok"
             ' The cost and revenue accounts have no cash-book equivalent, so their editors stay
@@ -45,42 +45,42 @@ Public Class uPanelEditKartaObal
         Else
             ' All four account lookups use the same analytic-account criteria. They differ only in
             ' the bound property.
-            SpolFun.BindXpoLookupView(BLookUpEditXpcUcetObstarania, NameOf(SelneRix.Data.tUcetAnalytika.Ucet), DataSpolFun.GetView(Of tUcetAnalytika)(ObjectKarta.Uow, DataSpolfunSelneRix.DajCriteriaAnalytUcet), NameOf(SelneRix.Data.tKartaObal.UcetObstarania) + "!", {NameOf(SelneRix.Data.tUcetAnalytika.Ucet), NameOf(SelneRix.Data.tUcetAnalytika.Nazov)}, ObjectKarta)
-            SpolFun.BindXpoLookupView(BLookUpEditXpcUcetSkladovy, NameOf(SelneRix.Data.tUcetAnalytika.Ucet), DataSpolFun.GetView(Of tUcetAnalytika)(ObjectKarta.Uow, DataSpolfunSelneRix.DajCriteriaAnalytUcet), NameOf(SelneRix.Data.tKartaObal.UcetSkladovy) + "!", {NameOf(tUcetAnalytika.Ucet), NameOf(tUcetAnalytika.Nazov)}, ObjectKarta)
-            SpolFun.BindXpoLookupView(BLookUpEditXpcUcetNakladovy, NameOf(tUcetAnalytika.Ucet), DataSpolFun.GetView(Of tUcetAnalytika)(ObjectKarta.Uow, DataSpolfunSelneRix.DajCriteriaAnalytUcet), NameOf(SelneRix.Data.tKartaObal.UcetNakladovy) + "!", {NameOf(tUcetAnalytika.Ucet), NameOf(tUcetAnalytika.Nazov)}, ObjectKarta)
-            SpolFun.BindXpoLookupView(BLookUpEditXpcUcetVynosovy, NameOf(tUcetAnalytika.Ucet), DataSpolFun.GetView(Of tUcetAnalytika)(ObjectKarta.Uow, DataSpolfunSelneRix.DajCriteriaAnalytUcet), NameOf(SelneRix.Data.tKartaObal.UcetVynosovy) + "!", {NameOf(tUcetAnalytika.Ucet), NameOf(tUcetAnalytika.Nazov)}, ObjectKarta)
+            SpolFun.BindXpoLookupView(BLookUpEditXpcUcetObstarania, NameOf(EcoSun.Data.tUcetAnalytika.Ucet), DataSpolFun.GetView(Of tUcetAnalytika)(ObjectKarta.Uow, DataSpolfunSelneRix.DajCriteriaAnalytUcet), NameOf(EcoSun.Data.tKartaObal.UcetObstarania) + "!", {NameOf(EcoSun.Data.tUcetAnalytika.Ucet), NameOf(EcoSun.Data.tUcetAnalytika.Nazov)}, ObjectKarta)
+            SpolFun.BindXpoLookupView(BLookUpEditXpcUcetSkladovy, NameOf(EcoSun.Data.tUcetAnalytika.Ucet), DataSpolFun.GetView(Of tUcetAnalytika)(ObjectKarta.Uow, DataSpolfunSelneRix.DajCriteriaAnalytUcet), NameOf(EcoSun.Data.tKartaObal.UcetSkladovy) + "!", {NameOf(tUcetAnalytika.Ucet), NameOf(tUcetAnalytika.Nazov)}, ObjectKarta)
+            SpolFun.BindXpoLookupView(BLookUpEditXpcUcetNakladovy, NameOf(tUcetAnalytika.Ucet), DataSpolFun.GetView(Of tUcetAnalytika)(ObjectKarta.Uow, DataSpolfunSelneRix.DajCriteriaAnalytUcet), NameOf(EcoSun.Data.tKartaObal.UcetNakladovy) + "!", {NameOf(tUcetAnalytika.Ucet), NameOf(tUcetAnalytika.Nazov)}, ObjectKarta)
+            SpolFun.BindXpoLookupView(BLookUpEditXpcUcetVynosovy, NameOf(tUcetAnalytika.Ucet), DataSpolFun.GetView(Of tUcetAnalytika)(ObjectKarta.Uow, DataSpolfunSelneRix.DajCriteriaAnalytUcet), NameOf(EcoSun.Data.tKartaObal.UcetVynosovy) + "!", {NameOf(tUcetAnalytika.Ucet), NameOf(tUcetAnalytika.Nazov)}, ObjectKarta)
         End If
 
         '#############################################################
         'pozicia v sklade
         '#############################################################
-        Dim neloaded As New ObneDor.Fw.Data.QueryHelper(FormKatalog.GetQuery(Of SelneRix.Data.tSkladovaPozicia)(), Nothing, $"New({NameOf(SelneRix.Data.tSkladovaPozicia.Oid)})")
+        Dim neloaded As New ObneDor.Fw.Data.QueryHelper(FormKatalog.GetQuery(Of EcoSun.Data.tSkladovaPozicia)(), Nothing, $"New({NameOf(EcoSun.Data.tSkladovaPozicia.Oid)})")
         ' Both position lookups share one query that projects only Oid. The second one's layout
         ' item is in HiddenItems, so it is bound but not shown.
-        SpolFun.BindSearchLookUpEditLinq(BLookUpEditPozVSklade, NameOf(SelneRix.Data.tSkladovaPozicia.Nazov), neloaded, NameOf(SelneRix.Data.tKartaTovaroveSkupiny.SkladovaPozicia) & "!", {NameOf(SelneRix.Data.tSkladovaPozicia.Nazov)}, ObjectKarta)
-        SpolFun.BindSearchLookUpEditLinq(BLookUpEditPozVSklade2, NameOf(SelneRix.Data.tSkladovaPozicia.Nazov), neloaded, NameOf(SelneRix.Data.tKartaTovaroveSkupiny.SkladovaPozicia2) & "!", {NameOf(SelneRix.Data.tSkladovaPozicia.Nazov)}, ObjectKarta)
+        SpolFun.BindSearchLookUpEditLinq(BLookUpEditPozVSklade, NameOf(EcoSun.Data.tSkladovaPozicia.Nazov), neloaded, NameOf(EcoSun.Data.tKartaTovaroveSkupiny.SkladovaPozicia) & "!", {NameOf(EcoSun.Data.tSkladovaPozicia.Nazov)}, ObjectKarta)
+        SpolFun.BindSearchLookUpEditLinq(BLookUpEditPozVSklade2, NameOf(EcoSun.Data.tSkladovaPozicia.Nazov), neloaded, NameOf(EcoSun.Data.tKartaTovaroveSkupiny.SkladovaPozicia2) & "!", {NameOf(EcoSun.Data.tSkladovaPozicia.Nazov)}, ObjectKarta)
 
         '#############################################################
         ' vratny obal
         '#############################################################
-        SpolFun.BindXpoCheckEdit(BCheckEditVratnyObal, NameOf(SelneRix.Data.tKartaObal.FiscalVratnyObal), ObjectKarta)
+        SpolFun.BindXpoCheckEdit(BCheckEditVratnyObal, NameOf(EcoSun.Data.tKartaObal.FiscalVratnyObal), ObjectKarta)
 
         '#############################################################
         ' obsahuje suvisiace karty
         '#############################################################
-        SpolFun.BindXpoCheckEdit(BCheckEditSuvisiace, NameOf(SelneRix.Data.tKartaObal.ObsahujeSuvisiace), ObjectKarta)
+        SpolFun.BindXpoCheckEdit(BCheckEditSuvisiace, NameOf(EcoSun.Data.tKartaObal.ObsahujeSuvisiace), ObjectKarta)
 
         '#############################################################
         ' obsahuje PLU a jeho nazov
         '#############################################################
-        SpolFun.BindXpoTextEdit(BCalcEditCisloPLU, NameOf(SelneRix.Data.tKartaObal.CisloPLU), ObjectKarta, ObjectKarta, bolReadOnly:=False)
-        SpolFun.BindXpoTextEdit(BTextEditNazovPLU, NameOf(SelneRix.Data.tKartaObal.NazovPLU), ObjectKarta, ObjectKarta, bolReadOnly:=False)
+        SpolFun.BindXpoTextEdit(BCalcEditCisloPLU, NameOf(EcoSun.Data.tKartaObal.CisloPLU), ObjectKarta, ObjectKarta, bolReadOnly:=False)
+        SpolFun.BindXpoTextEdit(BTextEditNazovPLU, NameOf(EcoSun.Data.tKartaObal.NazovPLU), ObjectKarta, ObjectKarta, bolReadOnly:=False)
 
         '#############################################################
         ' skupina kartz
         '#############################################################
 
-        If (CType(FormKatalog.AplikaciaData, SelneRix.Data.AplikaciaDataSelnerix).Nastavenia.GlobalOasis.NeviazaneTovaroveSkupiny) AndAlso ObjectKarta?.Sklad.Neviazany Then
+        If (CType(FormKatalog.AplikaciaData, EcoSun.Data.AplikaciaDataEcosun).Nastavenia.GlobalOasis.NeviazaneTovaroveSkupiny) AndAlso ObjectKarta?.Sklad.Neviazany Then
             ' Group selection is offered only when the global setting allows unbound product
             ' groups and the card's warehouse is Neviazany.
             SpolFun.BindXpoLookupView(BLookUpEditKartaSkupina, NameOf(tKartaSkupina.KodPopis), DataSpolFun.GetView(Of tKartaSkupina)(ObjectKarta.Uow), NameOf(tKarta.KartaSkupina) + "!", {NameOf(tKartaSkupina.Skupina), NameOf(tKartaSkupina.Nazov), "$" & NameOf(tKartaSkupina.KodPopis)}, ObjectKarta)
