@@ -34,7 +34,7 @@ Partial Public Class uPanelEditKartaSkladova
 
             ' Material cards never keep related items: the flag is forced off and the box locked.
             ' Switching to another type re-enables the box but leaves the flag off.
-            If ObjectKarta.Typ = ObneDor.EcoSun.Data.eTypKarty.Material Then
+            If ObjectKarta.Typ = ObneDor.EcoSun.Data.eTypKarty.Materiál Then
 
                 ObjectKarta.ObsahujeSuvisiace = False
                 BCheckEditSuvisiace.Enabled = False

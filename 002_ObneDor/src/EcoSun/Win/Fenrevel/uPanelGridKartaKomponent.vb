@@ -28,7 +28,7 @@ Public Class uPanelGridKartaKomponent
     ''' </summary>
     Private Sub PredEditForm_PredEditFormCreate(EditMod As EditMod, ByRef nespusti As Boolean) Handles MyBase.PredEditForm
         If ParentObject IsNot Nothing AndAlso TypeOf ParentObject Is tKartaSkladova Then
-            If Not (DirectCast(ParentObject, tKartaSkladova).Typ = eTypKarty.Vyrobok) And DirectCast(ParentObject, tKartaSkladova).ObsahujeSuvisiace = False Then
+            If Not (DirectCast(ParentObject, tKartaSkladova).Typ = eTypKarty.Výrobok) And DirectCast(ParentObject, tKartaSkladova).ObsahujeSuvisiace = False Then
                 nespusti = True
                 ObneDor.Fw.Win.Info.Vystraha("Skladová karta nie je správneho typu (výrobok alebo obsahuje súvisiace)!")
             End If
@@ -143,7 +143,7 @@ Public Class uPanelGridKartaKomponent
         ' Rows whose component is itself a product or a set, so it has its own components, are
         ' given a grey background. The parameters are substituted into the criteria before it is
         ' turned into text.
-        sf.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}.{1} = ? or {2}.{3} = ?", "Komponent", "Typ", "Komponent", "Typ"), eTypKarty.Vyrobok, eTypKarty.Sada).ToString
+        sf.Expression = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}.{1} = ? or {2}.{3} = ?", "Komponent", "Typ", "Komponent", "Typ"), eTypKarty.Výrobok, eTypKarty.Sada).ToString
         sf.Condition = DevExpress.XtraGrid.FormatConditionEnum.Expression
         sf.Appearance.BackColor = Color.Gainsboro
         sf.Appearance.Options.UseBackColor = True
@@ -201,7 +201,7 @@ Public Class uPanelGridKartaKomponent
         If Not EditKomponenta Is Nothing AndAlso Not EditKomponenta.Komponent Is Nothing Then
             Dim parentView As tKarta = Nothing
             If aktualne Then
-                If (Not EditKomponenta.Komponent Is Nothing AndAlso EditKomponenta.Komponent.Typ = eTypKarty.Vyrobok Or EditKomponenta.Komponent.Typ = eTypKarty.Sada) And EditKomponenta.Komponent.Komponenty.Count > 0 Then
+                If (Not EditKomponenta.Komponent Is Nothing AndAlso EditKomponenta.Komponent.Typ = eTypKarty.Výrobok Or EditKomponenta.Komponent.Typ = eTypKarty.Sada) And EditKomponenta.Komponent.Komponenty.Count > 0 Then
                     parentView = EditKomponenta.Komponent
                 End If
             Else
