@@ -49,7 +49,7 @@ Public Class LookUpEditDphSadzba
     ''' lRiadiaciDatum must not be Nothing, because the filter is applied at once and reads its
     ''' EditValue.
     ''' </summary>
-    Public Sub Init(ByVal luow As Fw.Data.UnitOfWorkSun, ByVal lRiadiaciDatum As Fw.Win.bDateEdit, ByVal lEditCollection As Fw.Data.XPCollectionSun, ByVal lEditObject As Fw.Data.XPObjectObneDor, ByVal lPosun As Integer)
+    Public Sub Init(ByVal luow As Fw.Data.UnitOfWorkSun, ByVal lRiadiaciDatum As Fw.Win.bDateEdit, ByVal lEditCollection As Fw.Data.XPCollectionSun, ByVal lEditObject As Fw.Data.XPObjectObneDor, Optional ByVal lPosun As Integer = 0)
 
         uow = luow
         EditCollection = lEditCollection

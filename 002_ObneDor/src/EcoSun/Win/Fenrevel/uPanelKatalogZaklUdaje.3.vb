@@ -15,7 +15,7 @@ Partial Class uPanelKatalogZaklUdaje
         If oEditKatalog.AplikaciaData.SpolocneAppData.LorreRex Then
             ' The TypeOf test comes first, so the comparison with True only runs on a Boolean
             ' PomocnyObjekt.
-            If TypeOf oEditKatalog.EDP.PomocnyObjekt Is Boolean AndAlso oEditKatalog.EDP.PomocnyObjekt = True Then
+            If TypeOf oEditKatalog.EditParametre.PomocnyObjekt Is Boolean AndAlso oEditKatalog.EditParametre.PomocnyObjekt = True Then
                 'nakopejeme odlišnosti
                 If oEditKatalog.EditMod = Fw.Win.EditMod.Pridavaj Or oEditKatalog.EditMod = Fw.Win.EditMod.Copy Then
                     If Not oEditKatalog.NovyCopy Then

@@ -179,7 +179,7 @@ Partial Public Class uPanelKatalogZaklUdaje
     Private Sub BSimpleButtonKatalog_Click(sender As Object, e As EventArgs) Handles BSimpleButtonSumarnaKarta.Click
         Dim prm As New Fw.Win.EditDetailParametre
         prm.AplikaciaWin = Me.oEditKatalog.AplikaciaWin
-        prm.EditMod = Fw.Data.eEditMod.mView
+        prm.EditMod = Fw.Win.EditMod.View
         ' With no card loaded, the parent variant of the catalogue is opened; otherwise the parent
         ' variant of the card. It opens read-only (mView), and nothing happens when there is no
         ' parent.

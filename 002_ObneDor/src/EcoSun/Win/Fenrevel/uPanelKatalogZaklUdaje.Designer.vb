@@ -55,7 +55,7 @@ Partial Class uPanelKatalogZaklUdaje
 		Me.BLookUpKategoria3 = New ObneDor.Fw.Win.bLookUpEditXpc()
 		Me.BLookUpKategoria2 = New ObneDor.Fw.Win.bLookUpEditXpc()
 		Me.BLookUpKategoria1 = New ObneDor.Fw.Win.bLookUpEditXpc()
-		Me.BLookUpEditDph = New ObneDor.EcoSun.Win.Fenrevel.LookUpEditDphSadzba()
+		Me.BLookUpEditDph = New ObneDor.EcoSun.Win.LookUpEditDphSadzba()
 		Me.BTextEditNazov = New ObneDor.Fw.Win.bTextEdit()
 		Me.BSearchLookUpEditLinqZariadenie = New ObneDor.Fw.Win.bSearchLookUpEditLinq()
 		Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView()
