@@ -407,6 +407,8 @@ Partial Public Class tKatalog : Inherits XpoEcoSunStav : Implements IOasisCeny, 
         [Variant]
         ' s13g002f: names of the other data version the document windows (002, issue 23) use
         <System.ComponentModel.Browsable(False)> ArticloveKarty_10 = 10
+        ' The stock card picker's "all cards" choice (no variant filter; uPanelGridKarta's VyberVariantov list); no card is of it.
+        <Global.System.ComponentModel.Browsable(False)> NeaplikovatVariant = -1
     End Enum
 
     ''' <summary>

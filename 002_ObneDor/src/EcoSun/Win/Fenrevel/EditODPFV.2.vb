@@ -11,7 +11,7 @@ Namespace EcoSun.Win.Fenrevel
 
         Private PovodnyStavObjednavky As tDokladOPF.eStavObjednavky = 0
 
-        Private ReadOnly _HodnotyPredvolenejOrganizacie As New Dictionary(Of String, (Hodnota As Object, DefaultHodnota As Object))
+        Private ReadOnly _HodnotyPredvolenejOrganizacie As New Dictionary(Of String, (objAktualna As Object, objPovodna As Object))
 
         Public Sub New()
             InitializeComponent()
@@ -61,8 +61,8 @@ Namespace EcoSun.Win.Fenrevel
             'vytvorenie objednavky z vyhladavania rezervacie
             If TypeOf EDP Is ParametreObjednavkyZRezervacie Then
                 'Nemozem vytvorit novy doklad lebo sa realne vytvara doklad, ktory je v DB
-                CType(Me.BarButtonItemNovy, Fw.Win.bBarButtonItem).Enabled = False
-                CType(Me.BarButtonItemNovy, Fw.Win.bBarButtonItem).Visibility = DevExpress.XtraBars.BarItemVisibility.Never
+                CType(Me.BarButtonItemNovy, DevExpress.XtraBars.BarButtonItem).Enabled = False
+                CType(Me.BarButtonItemNovy, DevExpress.XtraBars.BarButtonItem).Visibility = DevExpress.XtraBars.BarItemVisibility.Never
                 Me.UcStyriEditTlacitka1.DveTlacidla = True
                 Me.UcStyriEditTlacitka1.cmdDalsi.Enabled = False
             End If
@@ -116,7 +116,7 @@ Namespace EcoSun.Win.Fenrevel
                 Dim mnozstvoVMjPreObjednavku = mjPreObjednavky.PrepocitajMJ(pOPV.MnozstvoVKartovejMJ, True)
                 ' The unit's type decides whether the converted quantity goes to Vydaj or to
                 ' Balenie.
-                If mjPreObjednavky.Typ = eTypMJ.Vydaj Then
+                If mjPreObjednavky.Typ = eTypMJ.MJ Then
                     pol.Vydaj = mnozstvoVMjPreObjednavku
                 Else
                     pol.Balenie = mnozstvoVMjPreObjednavku

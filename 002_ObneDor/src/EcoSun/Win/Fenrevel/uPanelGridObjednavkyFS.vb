@@ -225,9 +225,9 @@ Public Class uPanelGridObjednavkyFS
                     If ParentDokladFS.MaNapojenePol Or Not MajuSpolocnePol(Me.ParentDokladFS, ZoznamObjednavok) Then
                         'Napojenie samotné
                         If oAplikaciaData.SpolocneAppData.DebugVybavObjednavky Then
-                            ParentDokladFS.NapojObjednavky(vybraneObjednavky, eSposobNapojeniaObj.KopiaPolozky, eSposobOceneniaPoloziekObj.Objednavka, eSposobUplateniaZliav.NeUplatňovať) '  s prevodom suborov
+                            ParentDokladFS.NapojObjednavky(vybraneObjednavky, eSposobNapojeniaObj.KopiaPolozky, eSposobOceneniaPoloziekObj.PodlaOBJ, eSposobUplateniaZliav.NeUplatňovať) '  s prevodom suborov
                         Else
-                            NapojObjednavkyNaFA(ParentDokladFS, vybraneObjednavky, eSposobNapojeniaObj.KopiaPolozky, eSposobOceneniaPoloziekObj.Objednavka, eSposobUplateniaZliav.NeUplatňovať) '  s prevodom suborov
+                            NapojObjednavkyNaFA(ParentDokladFS, vybraneObjednavky, eSposobNapojeniaObj.KopiaPolozky, eSposobOceneniaPoloziekObj.PodlaOBJ, eSposobUplateniaZliav.NeUplatňovať) '  s prevodom suborov
                         End If
                     Else
                         ' Reached when the document has no linked items yet but shares a catalogue
@@ -544,7 +544,7 @@ Public Class uPanelGridObjednavkyFS
 
         If lobjemp IsNot Nothing Then
             If ParentDokladFS.ObjUzVybrana(lobjemp) = False Then
-                ParentDokladFS.PriradObjednavku(lobjemp, lVyberObj, False, False, CType(CInt(zlucitPol), eSposobNapojeniaObj), eSposobOceneniaPoloziekObj.Objednavka, eSposobUplateniaZliav.NeUplatňovať, Nothing, False, Nothing, False, False)
+                ParentDokladFS.PriradObjednavku(lobjemp, lVyberObj, False, False, CType(CInt(zlucitPol), eSposobNapojeniaObj), eSposobOceneniaPoloziekObj.PodlaOBJ, eSposobUplateniaZliav.NeUplatňovať, Nothing, False, Nothing, False, False)
                 ParentDokladFS.VybavovalObj = True
             End If
         End If
@@ -907,7 +907,7 @@ Public Class uPanelGridObjednavkyFS
         Dim ObjednavkyFS As XPCollectionSun = Nothing
         ' A collective purchase invoice settles the orders of its delivery notes as well as its
         ' own linked orders.
-        If pFaVysporiadanie.TypZbernehoDokladu = eTypZbernyDoklad.ZberNakupov Then
+        If pFaVysporiadanie.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA Then
             ObjednavkyFS = DajObjednavkyZberFa(pFaVysporiadanie)
         End If
 
@@ -1085,10 +1085,10 @@ Public Class uPanelGridObjednavkyFS
                 uch.OidZdroj = pFaVysporiadanie.Oid
                 uch.Tabulka = pFaVysporiadanie.GetType.ToString
                 uch.RokZdroja = pFaVysporiadanie.AplikaciaDataEcoSun.ROT.AppRok.Rok
-                uch.Typ = eSaldoPolTyp.Vuhrada
+                uch.Typ = eSaldoPolTyp.Úhrada
                 uch.Datum = vysporiadanie.Datum
                 uch.Uhrada = vysporiadanie.Amount
-                uch.FormaUhrady = eFormaUhrady.Vysporiadanie
+                uch.FormaUhrady = eFormaUhrady.ZauctPreddavku
                 uch.DruhDokladu = pFaVysporiadanie.DruhUctDokladu
                 uch.CisloDokladu = CType(pFaVysporiadanie, tDokladFS).CisloFa
                 uch.Ucet = vysporiadanie.Payment.Saldo.Ucet
@@ -1142,7 +1142,7 @@ Public Class uPanelGridObjednavkyFS
 
             ' The invoice is committed first, then every other collected unit of work.
             pFaVysporiadanie.SaveAndCommit()
-            For Each uow In listUnitOfWork
+            For Each uow As UnitOfWorkSun In listUnitOfWork
                 uow.CommitChanges()
             Next
 
