@@ -26,7 +26,7 @@ Public Class TlacakPuHlavnaKniha
         InitializeComponent()
         ' Uow is created here and created again in PoShowGroup, so the later queries and
         ' calculations run on the instance from PoShowGroup.
-        TypTlacenia = eTypTlaceniaTlacak.ComboBox
+        TypTlacenia = eTypTlaceniaTlacak.Report
         Uow = New UnitOfWorkSelneRix(oAplikaciaWin.AplikaciaData)
         panel = lParamParSelneRix.Panel
     End Sub
@@ -70,7 +70,7 @@ Public Class TlacakPuHlavnaKniha
             ' Both branches prepare the same collection; the own-panel case only switches
             ' OdkialTlacim to Cielovy first.
             If JeToMojPanel() Then
-                OdkialTlacim = eGroupNastavenieTlace.Cielovy
+                OdkialTlacim = eGroupNastavenieTlace.PodlaGridu
                 PripravMainKolekciu(odkial)
             Else
                 PripravMainKolekciu(odkial)
@@ -141,7 +141,7 @@ Public Class TlacakPuHlavnaKniha
     ''' Tlac would print for the current settings.
     ''' </summary>
     Public Overrides Sub ChcemPridatVlastne()
-        If oTlacakTree.TypStav = eTypStav.NovyVlastny Then
+        If oTlacakTree.TypStav = eTypStav.MaVlastne Then
             Select Case oTlacakTree.ParentIndex
                 Case ObdobiaPuStaleTlace.PU_HlavnaKniha
                     ' ElseIf gives the cost-centre layout priority if both boxes were ever set. It
@@ -464,9 +464,9 @@ Public Class TlacakPuHlavnaKniha
     Private Function DajZoznamObdobi() As List(Of Integer)
         Dim zoznamObdobi As New List(Of Integer)
         Select Case UPanelVyberObdobia1.GetSposobVyberuObdobia()
-            Case uPanelVyberObdobia.eSposobVyberuObdobia.Mesiac, uPanelVyberObdobia.eSposobVyberuObdobia.Obdobie
+            Case uPanelVyberObdobia.eSposobVyberuObdobia.Vybrane
                 zoznamObdobi.Add(UPanelVyberObdobia1.VybraneObdobie)
-            Case uPanelVyberObdobia.eSposobVyberuObdobia.Nikdy
+            Case uPanelVyberObdobia.eSposobVyberuObdobia.Vsetky
                 If Uow.AplikaciaData.ROT.AppRok.JeKalendarny Then
                     For mesiac As Integer = 1 To 12
                         zoznamObdobi.Add(mesiac)
@@ -577,9 +577,9 @@ Public Class TlacakPuHlavnaKniha
             Case ObdobiaPuStaleTlace.PU_HlavnaKniha, ObdobiaPuStaleTlace.PU_HlavnaKniha_EN, ObdobiaPuStaleTlace.PU_HlavnaKniha_DE
                 NastavComboHS()
 
-                Dim typyUctu As Array = [Enum].GetValues(GetType(Data.eTypUctu))
+                Dim typyUctu As Array = [Enum].GetValues(GetType(eTypUctu))
                 For Each lTypUctu As [Enum] In typyUctu
-                    If CType(lTypUctu, eTypUctu) <> eTypUctu.Ziadny Then
+                    If CType(lTypUctu, eTypUctu) <> eTypUctu.Nedefinovaný Then
                         ' This "Description - Name" format is what DajZoznamTypovUctu parses back;
                         ' change both together.
                         BCheckedComboBoxEditTypUctu.Properties.Items.Add(Fw.Data.EnumHelper.GetDescription(lTypUctu) & " - " & lTypUctu.ToString())
@@ -594,12 +594,12 @@ Public Class TlacakPuHlavnaKniha
 
             Case ObdobiaPuStaleTlace.PU_InternaVysledovka, ObdobiaPuStaleTlace.PU_InternaVysledovkaPoHS, ObdobiaPuStaleTlace.PU_InternaVysledovkaPoMesiacoch
                 NastavComboHS()
-                Dim typyUctu As Array = [Enum].GetValues(GetType(Data.eTypUctu))
+                Dim typyUctu As Array = [Enum].GetValues(GetType(eTypUctu))
                 For Each lTypUctu As [Enum] In typyUctu
                     ' The internal income statement offers only the Naklad and Vynos account
                     ' types.
-                    If CType(lTypUctu, eTypUctu) <> eTypUctu.Ziadny AndAlso (CType(lTypUctu, eTypUctu) = eTypUctu.Naklad _
-                        Or CType(lTypUctu, eTypUctu) = eTypUctu.Vynos) Then
+                    If CType(lTypUctu, eTypUctu) <> eTypUctu.Nedefinovaný AndAlso (CType(lTypUctu, eTypUctu) = eTypUctu.Nákladový _
+                        Or CType(lTypUctu, eTypUctu) = eTypUctu.Výnosový) Then
                         BCheckedComboBoxEditTypUctu.Properties.Items.Add(Fw.Data.EnumHelper.GetDescription(lTypUctu) & " - " & lTypUctu.ToString())
                     End If
                 Next
@@ -624,10 +624,10 @@ Public Class TlacakPuHlavnaKniha
 
             Case ObdobiaPuStaleTlace.PU_InternaSuvaha, ObdobiaPuStaleTlace.PU_InternaSuvahaPoHS
                 NastavComboHS()
-                Dim typyUctu As Array = [Enum].GetValues(GetType(Data.eTypUctu))
+                Dim typyUctu As Array = [Enum].GetValues(GetType(eTypUctu))
                 For Each lTypUctu As [Enum] In typyUctu
-                    If CType(lTypUctu, eTypUctu) <> eTypUctu.Ziadny AndAlso (CType(lTypUctu, eTypUctu) = eTypUctu.Aktivum _
-                        Or CType(lTypUctu, eTypUctu) = eTypUctu.Pasivum) Then
+                    If CType(lTypUctu, eTypUctu) <> eTypUctu.Nedefinovaný AndAlso (CType(lTypUctu, eTypUctu) = eTypUctu.Aktívny _
+                        Or CType(lTypUctu, eTypUctu) = eTypUctu.Pasívny) Then
                         BCheckedComboBoxEditTypUctu.Properties.Items.Add(Fw.Data.EnumHelper.GetDescription(lTypUctu) & " - " & lTypUctu.ToString())
                     End If
                 Next
@@ -642,12 +642,12 @@ Public Class TlacakPuHlavnaKniha
             ' balance.
             Case ObdobiaPuStaleTlace.PU_InternaSuvahaPoMesiacoch
                 NastavComboHS()
-                Dim typyUctu As Array = [Enum].GetValues(GetType(Data.eTypUctu))
+                Dim typyUctu As Array = [Enum].GetValues(GetType(eTypUctu))
                 For Each lTypUctu As [Enum] In typyUctu
-                    If CType(lTypUctu, eTypUctu) <> eTypUctu.Ziadny AndAlso (CType(lTypUctu, eTypUctu) = eTypUctu.Aktivum _
-                       Or CType(lTypUctu, eTypUctu) = eTypUctu.Pasivum _
-                       Or CType(lTypUctu, eTypUctu) = eTypUctu.POHNaklady _
-                       Or CType(lTypUctu, eTypUctu) = eTypUctu.POHVynosy) Then
+                    If CType(lTypUctu, eTypUctu) <> eTypUctu.Nedefinovaný AndAlso (CType(lTypUctu, eTypUctu) = eTypUctu.Aktívny _
+                       Or CType(lTypUctu, eTypUctu) = eTypUctu.Pasívny _
+                       Or CType(lTypUctu, eTypUctu) = eTypUctu.Podsúvahový _
+                       Or CType(lTypUctu, eTypUctu) = eTypUctu.Začiatočný) Then
                         BCheckedComboBoxEditTypUctu.Properties.Items.Add(Fw.Data.EnumHelper.GetDescription(lTypUctu) & " - " & lTypUctu.ToString())
                     End If
                 Next
@@ -670,9 +670,9 @@ Public Class TlacakPuHlavnaKniha
                 BLayoutControlItem1.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                 BEmptySpaceItem1.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 
-                Dim typyUctu As Array = [Enum].GetValues(GetType(Data.eTypUctu))
+                Dim typyUctu As Array = [Enum].GetValues(GetType(eTypUctu))
                 For Each lTypUctu As [Enum] In typyUctu
-                    If CType(lTypUctu, eTypUctu) <> eTypUctu.Ziadny Then
+                    If CType(lTypUctu, eTypUctu) <> eTypUctu.Nedefinovaný Then
                         BCheckedComboBoxEditTypUctu.Properties.Items.Add(Fw.Data.EnumHelper.GetDescription(lTypUctu) & " - " & lTypUctu.ToString())
                     End If
                 Next
