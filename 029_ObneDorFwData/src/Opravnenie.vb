@@ -9,7 +9,7 @@ Imports DevExpress.Data.Filtering
 ''' </summary>
 Public Class Opravnenie
 
-    ''' <summary> Rights the framework itself asks for (Id, description). </summary>
+    ''' <summary> Rights the framework itself asks for (Id, description), and the settings window's (AplikaciaWin.OtvorNastavenia). </summary>
     Private Shared ReadOnly ZakladneOpravnenia As String(,) = {
         {"EditovatDatoveProstredie", "Správa dátových prostredí"},
         {"PovolitSpravovatStlpce", "Správa stĺpcov v zoznamoch"},
@@ -31,7 +31,8 @@ Public Class Opravnenie
         {"PovolitOpravuSpolocnychPohladov", "Oprava spoločných pohľadov"},
         {"ExportDoExcelu", "Export do Excelu"},
         {"Zalohovanie", "Zálohovanie"},
-        {"VolbaDalsie", "Ďalšie voľby"}}
+        {"VolbaDalsie", "Ďalšie voľby"},
+        {"HlavneNastavenia", "Hlavné nastavenia"}}
 
     ''' <summary> Creates the framework's rights types that are missing. </summary>
     Public Shared Sub VytvorCiselnikZakladnychOpravneni(lAplikaciaData As AplikaciaData)
