@@ -46,11 +46,19 @@ Public NotInheritable Class EcoSunStart
     Public Sub Spusti(pokial As Action(Of frmMDIEcoSunMain))
         Dim hotovo As Boolean = False
         Dim chyba As Exception = Nothing
+        Dim sledovane As Boolean = False
+        Dim ukazane As Boolean = False
         Dim sledovac As New Timer With {.Interval = 200}
         AddHandler sledovac.Tick,
             Sub()
                 Dim okno = TryCast(AplikaciaWin.MainForm, frmMDIEcoSunMain)
-                If hotovo OrElse okno Is Nothing OrElse Not okno.Visible OrElse Not okno.Loaded Then Return
+                If okno Is Nothing Then Return
+                ' The window is up once its own Shown handlers have run (the first set-up's dialogs among them).
+                If Not sledovane Then
+                    sledovane = True
+                    If okno.Visible Then ukazane = True Else AddHandler okno.Shown, Sub() ukazane = True
+                End If
+                If hotovo OrElse Not ukazane OrElse Not okno.Visible OrElse Not okno.Loaded Then Return
                 hotovo = True
                 sledovac.Stop()
                 Try

@@ -736,7 +736,7 @@ namespace DevExpress.XtraEditors
             try { Box.ThreeState = Properties.AllowGrayed; Box.CheckState = CheckState; Box.Text = Properties.Caption; }
             finally { boxUpdating = false; }
         }
-        public override string Text { get => Properties.Caption; set => Properties.Caption = value; }
+        public override string Text { get => Properties.Caption ?? string.Empty; set => Properties.Caption = value; }
         public override void OnPropertiesChanged() { base.OnPropertiesChanged(); SyncInner(); }
         public void Toggle() => Checked = !Checked;
     }
