@@ -88,7 +88,8 @@ Public Class _frmEditDetail
         Select Case _editMod
             Case EditMod.Novy
                 Dim typ As Type = If(EDP.EditObjectType, EDP.EditObject?.GetType())
-                _objekt = CType(Activator.CreateInstance(typ, New Object() {_uow}), XPObjectObneDor)
+                ' A new record the caller made in the form's unit of work is the one edited (ZaciatokEcoSun commits it).
+                _objekt = If(EDP.EditObject IsNot Nothing AndAlso EDP.EditObject.Session Is _uow, CType(EDP.EditObject, XPObjectObneDor), CType(Activator.CreateInstance(typ, New Object() {_uow}), XPObjectObneDor))
             Case EditMod.Kopia
                 _objekt = CType(Activator.CreateInstance(EDP.EditObject.GetType(), New Object() {_uow}), XPObjectObneDor)
                 KopirujHodnoty(CType(_uow.GetObjectByKey(EDP.EditObject.GetType(), EDP.EditObject.Session.GetKeyValue(EDP.EditObject)), XPObjectObneDor), _objekt)
