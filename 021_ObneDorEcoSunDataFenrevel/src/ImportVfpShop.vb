@@ -463,7 +463,7 @@ Public Class ImportVfpShop
             ImportParagonSubor(uow, ImportHelper, za, nsubor)
         End If
 
-        za.TypHlavicky = tParagon.eTypHlavicky.Predaj
+        za.TypHlavicky = tParagon.eTypHlavicky.Normalna
         za.VfpImportovane = True
         za.WriteLog = False
         za.DKP = nDKP
@@ -576,7 +576,7 @@ Public Class ImportVfpShop
         End If
 
         za.VfpImportovane = True
-        za.TypPolozky = tParagonPol.eTypPolozky.Polozka
+        za.TypPolozky = tParagonPol.eTypPolozky.Normalna
 
         za.WriteLog = False
         za.Zaz_hpr = nZaz_hpr

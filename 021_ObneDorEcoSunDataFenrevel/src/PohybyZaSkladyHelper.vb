@@ -66,7 +66,7 @@ Public Class PohybyZaSkladyHelper
         novaPolozka.ObchodPartner = lPolozka.DokladFS.Organizacia
         ' FAP/FAV rows show the document description. Other rows show the partner name, which
         ' is Nothing without an organisation.
-        If lPolozka.DokladFS.Tpoh = MovementType.FAP Or lPolozka.DokladFS.Tpoh = MovementType.FAV Then
+        If lPolozka.DokladFS.Tpoh = MovementType.PDFD Or lPolozka.DokladFS.Tpoh = MovementType.PDFV Then
             novaPolozka.Popis = lPolozka.DokladFS.Popis
         Else
             novaPolozka.Popis = lPolozka.DokladFS.Organizacia?.Nazov
@@ -93,7 +93,7 @@ Public Class PohybyZaSkladyHelper
         novaPolozka.CenaDPH = lPolozka.CenaDph
 
         novaPolozka.Cena_MJ = lPolozka.Cena_mj
-        PrepoctyOasis.VypocitajCenyZdola(lPolozka.Cena_mj, novaPolozka.Cena_MJ_DPH, lPolozka.DphSadzba, , lPolozka.ZaokruhlenieCien())
+        PrepoctyOasis.VypocitajCenyZdola(lPolozka.Cena_mj, novaPolozka.Cena_MJ_DPH, lPolozka.DphSadzba, eCharakterCeny.Veľkoobchodná, lPolozka.ZaokruhlenieCien())
         novaPolozka.Sklad = lPolozka.SkladKarta.Sklad
         novaPolozka.Unit = lPolozka.Katalog.MJ?.Kod
         novaPolozka.Rezervovane = lPolozka.SkladKarta.Rezervovane
@@ -237,7 +237,7 @@ Public Class PohybyZaSkladyHelper
         ' Opening row. Uses the card's Stav00 when a card is given, otherwise the catalogue's,
         ' and restarts the running balance from it.
         Dim novaPolozka As New tPohybyZaSklady(uow)
-        novaPolozka.MovementKind = MovementType.PoC
+        novaPolozka.MovementKind = MovementType.PS
         novaPolozka.Datum = uow.AplikaciaDataEcoSun.ROT.AppRok.RokuZaciatok
 
 
@@ -285,7 +285,7 @@ Public Class PohybyZaSkladyHelper
             ' Each card overwrites the balance. Only the last warehouse's value remains after
             ' the loop.
             predchadzajuciZostatok = novaPolozka.Prijem_mj
-            novaPolozka.MovementKind = MovementType.PoC
+            novaPolozka.MovementKind = MovementType.PS
             novaPolozka.Datum = uow.AplikaciaDataEcoSun.ROT.AppRok.RokuZaciatok
             novaPolozka.ObdobieMesiac = "00"
             novaPolozka.Sklad = New XPQuery(Of tSklad)(uow).First(Function(x) x.Oid = karta.Sklad.Oid)

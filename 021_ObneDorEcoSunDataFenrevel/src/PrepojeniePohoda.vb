@@ -370,7 +370,7 @@ Public Class PrepojeniePohoda
             ' is still missing, Kurz stays unset.
             Dim kl As tKurzovyListok = Uow.Query(Of tKurzovyListok).FirstOrDefault(Function(k) k.Mena Is DirectCast(obj, tDokladFenrevelShop).Mena AndAlso k.Datum.Date = obj.Datum.Date.AddDays(-1))
             If kl Is Nothing Then
-                Uow.AplikaciaDataEcoSun.SpolocneAppDataEcoSun.NacitajKurzListok(ReadKLFromECB.eRozsahStiahnutiaECB.[Error])     'nacitanie Kurzoveho listka pokial este nieje
+                Uow.AplikaciaDataEcoSun.SpolocneAppDataEcoSun.NacitajKurzListok(ReadKLFromECB.eRozsahStiahnutiaECB.Dni90)     'nacitanie Kurzoveho listka pokial este nieje
                 kl = Uow.Query(Of tKurzovyListok).FirstOrDefault(Function(k) k.Mena Is DirectCast(obj, tDokladFenrevelShop).Mena AndAlso k.Datum.Date = obj.Datum.Date.AddDays(-1))
             End If
             If kl IsNot Nothing Then DirectCast(obj, tDokladFenrevelShop).Kurz = kl.Stred

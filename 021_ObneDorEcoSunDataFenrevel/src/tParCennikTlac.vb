@@ -81,7 +81,7 @@ Public Class tParCennikTlac
     Public Sub DoplnPrednastaveneHodnoty(pUzivatel As ObneDor.Fw.Data.tUzivatel)
         Uzivatel = pUzivatel
         TypVyberu = ObneDor.Fw.Data.eTypVyberu.kriterium
-        KtoraCena = eCenoveHladiny.CenovaHlad1
+        KtoraCena = eCenoveHladiny.Cena_1
         CenaSDph = True
         ' Now.Date drops the time of day, so a call at 14:35 stores midnight of that same day.
         CenaZaDatum = Now.Date

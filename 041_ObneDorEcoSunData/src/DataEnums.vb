@@ -505,6 +505,8 @@ Public Enum eCenoveHladiny
     <Browsable(False)> <Description("Plná možná predajná cena")> PlnaMoznaPredajnaCena = 62
     <Browsable(False)> <Description("Plná možná predajná cena s overhead")> PlnaMoznaPredajnaCenaSOverhead = 63
     <Browsable(False)> <Description("Maloobchodná")> MaloobchodnU = 64
+    ' s13g021c: the comparative price the labels (021 tParEtikety) default to
+    <Browsable(False)> <Description("Porovnávacia cena")> Porovnavacia = 65
 End Enum
 
 Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu

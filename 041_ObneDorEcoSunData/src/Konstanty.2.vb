@@ -1298,4 +1298,6 @@ Public Enum eTpoh
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("FA_Vydana")> FA_Vydana = 934
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("oDagenerAutoPredkontUCTOVANIEPI")> oDagenerAutoPredkontUCTOVANIEPI = 935
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("obNakup")> obNakup = 936
+    ' s13g021c: the closing-balance row of the stock movements list (021 PohybyZaSkladyHelper; its opening row is PS)
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("PoK")> PoK = 937
 End Enum
