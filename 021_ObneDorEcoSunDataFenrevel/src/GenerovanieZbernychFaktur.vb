@@ -258,7 +258,7 @@ Public Class GenerovanieZbernychFaktur
             ' Picks only DLs that are not yet linked to a collective invoice and are not
             ' collective documents themselves. Once a DL is linked through ZbernaFa, later runs
             ' skip it.
-            Dim criteraUrcujucaCoZberat = CriteriaOperator.Parse($"IsNull({NameOf(tDokladFS.ZbernaFa)}) And {NameOf(tDokladFS.DL)} = ? And {NameOf(tDokladFS.TypZbernehoDokladu)} = ?", True, eTypZbernyDoklad.NieJeZbernyDoklad)
+            Dim criteraUrcujucaCoZberat = CriteriaOperator.Parse($"IsNull({NameOf(tDokladVE.ZbernaFa)}) And {NameOf(tDokladFS.DL)} = ? And {NameOf(tDokladPEVE.TypZbernehoDokladu)} = ?", True, eTypZbernyDoklad.Doklad)
             xpColVyber = New XPCollectionSun(UnitOfWorkZberne, typDokladu, CriteriaOperator.And(criteraVyberu, criteraUrcujucaCoZberat))
         Else
             xpColVyber = New XPCollectionSun(UnitOfWorkZberne, typDokladu, False)
@@ -270,7 +270,7 @@ Public Class GenerovanieZbernychFaktur
                 ' Missing, deleted or non-DL documents are skipped without a message. Documents
                 ' already in collective invoicing get a warning instead.
                 If subObj Is Nothing OrElse subObj.IsDeleted OrElse Not subObj.DL Then Continue For
-                If subObj.TypZbernehoDokladu <> eTypZbernyDoklad.NieJeZbernyDoklad OrElse subObj.GetMemberValue("ZbernaFa") IsNot Nothing Then
+                If subObj.TypZbernehoDokladu <> eTypZbernyDoklad.Doklad OrElse subObj.GetMemberValue("ZbernaFa") IsNot Nothing Then
                     PridajRiadok($"DL {subObj.Cislo} je už zaradený do zbernej fakturácie.", String.Empty, EnumObrazok.DVVarovanie)
                 Else
                     xpColVyber.Add(subObj)
@@ -327,7 +327,7 @@ Public Class GenerovanieZbernychFaktur
             ' PridajInfoPolozky.
             If Not otGenZberParametre.ZlucitPolozkyPodlaPRevadzkyADph Then
                 PridajInfoPolozky(vystavnyDoklad)
-                vystavnyDoklad.NastavPolozkyPodlaTypu()
+                vystavnyDoklad.NastavPolozkyPodlaTypu(vystavnyDoklad.Typ)
             End If
             ' Totals are recalculated before the discount, because the discount amounts are read
             ' from SpoluBezDPH.

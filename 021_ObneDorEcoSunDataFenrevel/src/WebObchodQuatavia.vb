@@ -113,7 +113,7 @@ Public Class WebObchodQuatavia : Inherits WebObchodBase
         ' The shop record is reloaded in this unit of work because XPO does not allow objects from
         ' another session to be assigned.
         udalost.WebObchod = uow.Query(Of tWebObchod)().FirstOrDefault(Function(w) w.Oid = WebZaznam.Oid)
-        udalost.Typ = tWebObchodUdalost.eTypUdalosti.Udalost
+        udalost.Typ = tWebObchodUdalost.eTypUdalosti.Prebehlo
         dirInfo = New DirectoryInfo(CestaObjednavky)
 
         ' Only top-level files are read, so files already moved to WEB_ZALOHA or ZLE are never
@@ -281,7 +281,7 @@ Public Class WebObchodQuatavia : Inherits WebObchodBase
                 Continue For
             End If
             If skladovaKarta.ParametrePreCeny IsNot Nothing Then
-                skladovaKarta.ParametrePreCeny.PripravPoliaPreCenuCennikovuKarty(Uow, tCennik.eTypCennika.PredajnyCennik)
+                skladovaKarta.ParametrePreCeny.PripravPoliaPreCenuCennikovuKarty(Uow, tCennik.eTypCennika.Na_zákazníka)
             End If
 
             If polozka.JEDN.IsNotEmpty Then
@@ -408,7 +408,7 @@ Public Class WebObchodQuatavia : Inherits WebObchodBase
         ' Only sales price lists are selected, either published or of type PlatilDo with today
         ' inside their date range. They must belong to organizations flagged for a web shop whose
         ' WebObchody contains this shop's Oid and whose IČO is not empty.
-        Dim query = Uow.Query(Of tCennikOrganizacia)().Where(Function(c) c.Cennik IsNot Nothing AndAlso c.Cennik.Typ = tCennik.eTypCennika.PredajnyCennik AndAlso ((c.Cennik.Platnost = tCennik.ePlatnost.Zverejneny) OrElse (c.Cennik.Platnost = tCennik.ePlatnost.PlatilDo AndAlso c.Cennik.DatumOd.Date <= Today AndAlso c.Cennik.DatumDo.Date >= Today)) AndAlso c.Organizacia IsNot Nothing AndAlso c.Organizacia.WebObchod AndAlso c.Organizacia.WebObchody.Contains(WebZaznam.Oid.ToString()) AndAlso String.IsNullOrEmpty(c.Organizacia.ICO) = False)
+        Dim query = Uow.Query(Of tCennikOrganizacia)().Where(Function(c) c.Cennik IsNot Nothing AndAlso c.Cennik.Typ = tCennik.eTypCennika.Na_zákazníka AndAlso ((c.Cennik.Platnost = tCennik.ePlatnost.Platný) OrElse (c.Cennik.Platnost = tCennik.ePlatnost.Platný_Od_Do AndAlso c.Cennik.DatumOd.Date <= Today AndAlso c.Cennik.DatumDo.Date >= Today)) AndAlso c.Organizacia IsNot Nothing AndAlso c.Organizacia.WebObchod AndAlso c.Organizacia.WebObchody.Contains(WebZaznam.Oid.ToString()) AndAlso String.IsNullOrEmpty(c.Organizacia.ICO) = False)
 
         Dim public_F = (From c In query Select c.Cennik, c.Organizacia.ICO, Prevadzka = If(c.Prevadzka.IdPrevadzky, String.Empty)).ToList()
 
@@ -420,7 +420,7 @@ Public Class WebObchodQuatavia : Inherits WebObchodBase
         For Each HlavickaSubor In From x In public_F Group By x.Cennik Into Group
             Dim Hlavicka As New VFPData With {.Polozky = New List(Of cn_xml)}
 
-            Dim pol = (From p As tCennikPolozka In HlavickaSubor.Cennik.CennikPolozky Where p.Katalog IsNot Nothing Select p.Katalog.Cislo, p.CenaBezDph, p.Katalog.NajlepsiaCena).ToList()
+            Dim pol = (From p As tCennikPolozka In HlavickaSubor.Cennik.CennikPolozky.Cast(Of tCennikPolozka)() Where p.Katalog IsNot Nothing Select p.Katalog.Cislo, p.CenaBezDph, p.Katalog.NajlepsiaCena).ToList()
 
             For Each Polozka In pol
                 ' Prices are rounded to 4 places with Math.Round's default to-even rule, e.g.

@@ -248,12 +248,17 @@ Public Enum eTypZbernyDoklad
     <System.ComponentModel.Browsable(False)> VF = 30
     <System.ComponentModel.Browsable(False)> Vydajka = 31
     <System.ComponentModel.Browsable(False)> PrijemkovaZberna = 32
+    ' s13g021c: a delivery note collected, with others, into one collective invoice (021 GenerovanieZbernychFaktur)
+    <System.ComponentModel.Browsable(False)> ViacDoklJedenaZbernaFa = 33
 End Enum
 
 Public Enum eTypZbernaPolozka
     Polozka
     SumarnaPolozka = 10
     ZbernaPolozka = 20
+    ' s13g021c: collective-invoice lines of 021 GenerovanieZbernychFaktur: a note taken over from a non-stock line, a plain line from a taken-over stock card
+    <System.ComponentModel.Browsable(False)> PrevzataPoznamkaZNeskladovejPolozky = 30
+    <System.ComponentModel.Browsable(False)> ObycajnaZPrevzatejSkladovejKarty = 40
 End Enum
 
 Public Enum eSuhrnnyVykazStav
