@@ -210,6 +210,8 @@ Public Enum eFormaUhrady
     <Description("Registrované stvrdenie pošte")> RegistrovaneStvrdeniePoste = 112
     <Description("Vysporiadanie")> Vysporiadanie = 113
     <Description("Prevod vopred")> cPrevod_vopred = 114
+    ' s13g021c: the Obrirex web order import (021 ImportXMLWebObjObrirex) gives it to payment id "OS"
+    <Browsable(False)> <Description("Zahraničná")> Zahranicna = 115
 End Enum
 Public Enum eFormaUhradyOrg
     ''' <summary>
@@ -484,6 +486,8 @@ Public Enum eDphVypocet
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <Browsable(False)> <Description("Z ceny, DPH nepočítať")> zCenyNepocitat = 80
     <Browsable(False)> <Description("Z ceny s DPH, DPH nepočítať")> zCenyDphNepocitat = 90
+    ' s13g021c: the Obrirex web order import (021 ImportXMLWebObjObrirex) names it for its orders
+    <Browsable(False)> <Description("Prepočet na cenu vrátane poukazov")> VypocetJePrepocetNaCenuVratanePoukazy = 100
 End Enum
 
 Public Enum eDmvZmenaSadzbyPreKategoriu

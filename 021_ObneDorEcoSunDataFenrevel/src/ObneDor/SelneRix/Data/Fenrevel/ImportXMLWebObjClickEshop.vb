@@ -98,7 +98,7 @@ Public Class ImportXMLWebObjClickEshop
                 objDoklad = New OrderDocument(uow) With {
                     .OBJ = True,
                     .VS_OBJ = oOrderNumber,
-                    .Zdroj = eZdrojOBJD.IMPORT_XML_OBJ_OASIS_SHOP_CLICK_ESHOP
+                    .Zdroj = eZdrojOBJD.ClickEshop
                 }
 
                 ' typ dokladu
@@ -393,7 +393,7 @@ Public Class ImportXMLWebObjClickEshop
                         ' retry. If the retry also gives 0, the rate becomes 1, so a found
                         ' currency never leaves Kurz at 0.
                         If kurz = 0 Then
-                            AppData.SpolocneAppDataSelneRix.NacitajKurzListok(ReadKLFromECB.eRozsahStiahnutiaECB.StiahnutKurzListokZaDnesSASSR)
+                            AppData.SpolocneAppDataSelneRix.NacitajKurzListok(ReadKLFromECB.eRozsahStiahnutiaECB.Den1)
                             kurz = objDoklad.Mena.DajKurzPreDatum(datumKurzu)
                         End If
 
@@ -544,7 +544,7 @@ Public Class ImportXMLWebObjClickEshop
                         End If
 
                         ' doklad s cenami s DPH aby sa ceny zhora zaokruhlovali a korektne spocitali celkove
-                        objDoklad.DphVypocet = eDphVypocet.CenyZhora
+                        objDoklad.DphVypocet = eDphVypocet.Zhora
 
                         ' Kurz is 0 here only when the currency block above did not set a rate. In
                         ' that case prices are stored as domestic amounts without conversion.
@@ -553,19 +553,19 @@ Public Class ImportXMLWebObjClickEshop
 
                             ' vždy prídu ceny s dph
                             poloz.CenaDph = If(cena >= 0, cena, cena * (-1))
-                            PrepoctyOasis.VypocitajCenyZhora(poloz.CenaBezDph, poloz.CenaDph, poloz.DphSadzba)
+                            PrepoctyOasis.VypocitajCenyZhora(poloz.CenaBezDph, poloz.CenaDph, poloz.DphSadzba, eCharakterCeny.Kombinovaná, poloz.ZaokruhlenieCien())
 
                         ElseIf objDoklad.Mena Is Nothing OrElse objDoklad.Mena.KodMeny = "EUR" Then
                             ' do vedomej ceny iba vtedy ak ide do EUR
 
                             ' vždy prídu ceny s dph
                             poloz.CenaDph = If(cena >= 0, cena, cena * (-1))
-                            PrepoctyOasis.VypocitajCenyZhora(poloz.CenaBezDph, poloz.CenaDph, poloz.DphSadzba)
+                            PrepoctyOasis.VypocitajCenyZhora(poloz.CenaBezDph, poloz.CenaDph, poloz.DphSadzba, eCharakterCeny.Kombinovaná, poloz.ZaokruhlenieCien())
 
                         Else
                             ' vždy prídu ceny s dph
                             poloz.CmCenaDph = If(cena >= 0, cena, cena * (-1))
-                            PrepoctyOasis.VypocitajCenyZhora(poloz.CmCenaBezDph, poloz.CmCenaDph, poloz.DphSadzba)
+                            PrepoctyOasis.VypocitajCenyZhora(poloz.CmCenaBezDph, poloz.CmCenaDph, poloz.DphSadzba, eCharakterCeny.Kombinovaná, poloz.ZaokruhlenieCienCM())
 
                             ' cena bez DPH v domácej mene sa prepočíta z cudzej meny kurzom dokladu
                             poloz.CenaBezDph = PrepoctyOasis.DajCenuZoZahranicnej(poloz.CmCenaBezDph, objDoklad.Kurz)
@@ -850,7 +850,7 @@ Public Class ImportXMLWebObjClickEshop
                     ' Contains filter only narrows the candidates, and the first record that
                     ' yields a Slovak value wins. Without a translation, the foreign value is
                     ' stored.
-                    If parameterHodnota IsNot Nothing AndAlso (kurzorTyp = eParameterTyp.Zoznam OrElse kurzorTyp = eParameterTyp.ZoznamMn) Then
+                    If parameterHodnota IsNot Nothing AndAlso (kurzorTyp = eParameterTyp.HodnotaZoZoznamu OrElse kurzorTyp = eParameterTyp.ViacHodnotZoZoznamu) Then
                         Dim parametre As New XPCollection(Of tParameterPolozka)(uow, CriteriaOperator.Parse("Zoznam Is Not Null AND ZoznamIneJazyky Is Not Null AND Contains(ZoznamIneJazyky, ?)", parameterHodnota))
                         Dim translatedWithParam = (From p In parametre.Cast(Of tParameterPolozka)()
                                                    Select Rec = p, Sk = TranslateForeignValueToSK(p.Zoznam, p.ZoznamIneJazyky, parameterHodnota)).
@@ -872,7 +872,7 @@ Public Class ImportXMLWebObjClickEshop
                 .Poradie = poradie
                 }
 
-                If parameterHodnota IsNot Nothing AndAlso (kurzorTyp = eParameterTyp.Zoznam OrElse kurzorTyp = eParameterTyp.ZoznamMn) Then
+                If parameterHodnota IsNot Nothing AndAlso (kurzorTyp = eParameterTyp.HodnotaZoZoznamu OrElse kurzorTyp = eParameterTyp.ViacHodnotZoZoznamu) Then
                     Dim parametre As New XPCollection(Of tParameterPolozka)(uow, CriteriaOperator.Parse("Zoznam Is Not Null AND ZoznamIneJazyky Is Not Null AND Contains(ZoznamIneJazyky, ?)", parameterHodnota))
                     Dim translatedWithParam = (From p In parametre.Cast(Of tParameterPolozka)()
                                                Select Rec = p, Sk = TranslateForeignValueToSK(p.Zoznam, p.ZoznamIneJazyky, parameterHodnota)).

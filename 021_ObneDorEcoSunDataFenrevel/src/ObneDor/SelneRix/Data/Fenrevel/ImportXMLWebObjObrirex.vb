@@ -72,7 +72,7 @@ Public Class ImportXMLWebObjObrirex : Inherits ImportXMLWeb
             If importovat Then
                 lobjed = New OrderDocument(uow)
                 lobjed.OBJ = True
-                lobjed.Zdroj = eZdrojOBJD.Web
+                lobjed.Zdroj = eZdrojOBJD.WebObrirex
                 lobjed.VS_OBJ = lobjedObrirex.order
                 If shoptet Then
                     ' In Shoptet mode the shipping VAT percentage selects one rate for payment,
@@ -98,7 +98,7 @@ Public Class ImportXMLWebObjObrirex : Inherits ImportXMLWeb
                     lorganizacia.DIC = lobjedObrirex.customer.invoice_company.dic
                     lorganizacia.ICDPH = lobjedObrirex.customer.invoice_company.ic_dph
                 End If
-                ZapisPoznamku(NameOf(tDokladFenrevelShop.Poznamka), lobjed, lobjedObrirex.order_note)
+                ZapisPoznamku(NameOf(OrderDocument.Poznamka), lobjed, lobjedObrirex.order_note)
 
                 If lorganizacia Is Nothing Then
 
@@ -118,7 +118,7 @@ Public Class ImportXMLWebObjObrirex : Inherits ImportXMLWeb
                         If lorganizacia.ICDPH.IsEmpty Then ZapisLogovyRiadok("&C ICDPH Chyba?")
 
                     End If
-                    lorganizacia.IdOrganizacie = GetMaxStringByPrefix(GetType(tOrganizacia), NameOf(tOrganizacia.IdOrganizacie), NameOf(tOrganizacia.IdOrganizacieSort), String.Empty, oAplikaciaData)
+                    lorganizacia.IdOrganizacie = DataSpolFun.GetMaxStringByPrefix(GetType(tOrganizacia), NameOf(tOrganizacia.IdOrganizacie), NameOf(tOrganizacia.IdOrganizacieSort), String.Empty, oAplikaciaData)
                 End If
                 If lorganizacia Is Nothing = False Then
                     ' This runs for matched and new organizations alike: an empty ICO always sets
@@ -605,7 +605,7 @@ Public Class ImportXMLWebObjObrirex : Inherits ImportXMLWeb
                 uow.CommitChanges()
 
                 ' Mail templates run only after the commit, on the stored document.
-                tSablonaMail.SpracujDokladSablonaMail(lobjed, tSablonaMail.eKedySpracovanie.VygenerovaniePolozky, Nothing, "", "")
+                tSablonaMail.SpracujDokladSablonaMail(lobjed, tSablonaMail.eKedySpracovanie.ObjednavkaImportWebObchod, Nothing, "", "")
             End If
         End Using
 
