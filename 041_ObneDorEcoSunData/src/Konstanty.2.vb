@@ -248,12 +248,17 @@ Public Enum eTypZbernyDoklad
     <System.ComponentModel.Browsable(False)> VF = 30
     <System.ComponentModel.Browsable(False)> Vydajka = 31
     <System.ComponentModel.Browsable(False)> PrijemkovaZberna = 32
+    ' s13g021c: a delivery note collected, with others, into one collective invoice (021 GenerovanieZbernychFaktur)
+    <System.ComponentModel.Browsable(False)> ViacDoklJedenaZbernaFa = 33
 End Enum
 
 Public Enum eTypZbernaPolozka
     Polozka
     SumarnaPolozka = 10
     ZbernaPolozka = 20
+    ' s13g021c: collective-invoice lines of 021 GenerovanieZbernychFaktur: a note taken over from a non-stock line, a plain line from a taken-over stock card
+    <System.ComponentModel.Browsable(False)> PrevzataPoznamkaZNeskladovejPolozky = 30
+    <System.ComponentModel.Browsable(False)> ObycajnaZPrevzatejSkladovejKarty = 40
 End Enum
 
 Public Enum eSuhrnnyVykazStav
@@ -1298,4 +1303,6 @@ Public Enum eTpoh
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("FA_Vydana")> FA_Vydana = 934
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("oDagenerAutoPredkontUCTOVANIEPI")> oDagenerAutoPredkontUCTOVANIEPI = 935
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("obNakup")> obNakup = 936
+    ' s13g021c: the closing-balance row of the stock movements list (021 PohybyZaSkladyHelper; its opening row is PS)
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("PoK")> PoK = 937
 End Enum
