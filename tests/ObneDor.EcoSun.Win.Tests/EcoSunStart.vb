@@ -131,6 +131,10 @@ Public NotInheritable Class EcoSunStart
             AppData.Dispose()
         Catch
         End Try
+        Try
+            Directory.Delete(Adresar, True)
+        Catch
+        End Try
     End Sub
 End Class
 
