@@ -648,14 +648,14 @@ Namespace EcoSun.Win.Fenrevel
             Select Case ADE.Nastavenia.UzivatelOasis.ZmenuCenyPredCenyVykonatPodla
                 Case eZmenaCenyNakupu.BezDph
                     If sklneviazaneMat Then
-                        zCena = lPolozka.SkladKarta.CenaNakupBezDphNeviazana
+                        zCena = lPolozka.SkladKarta.CenaNakupBezDph
                     Else
                         zCena = lPolozka.SkladKarta.Katalog.CenaNakupBezDph
                     End If
 
                 Case eZmenaCenyNakupu.BezDphSpriemerovanou
                     If sklneviazaneMat Then
-                        zCena = lPolozka.SkladKarta.CenaNakupBezDphOnNeviazana
+                        zCena = lPolozka.SkladKarta.CenaNakupBezDphOn
                     Else
                         zCena = lPolozka.SkladKarta.Katalog.CenaNakupBezDphOn
                     End If

@@ -36,7 +36,7 @@ Partial Public Class uPanelEditKartaSkladova
         If FormKatalog.AplikaciaData.DajViditelnost("FenrevelModulyRozsirenaVyroba") Then
             Dim queryZmatok = FormKatalog.GetQuery(Of tKartaSkladova)
             ' The parent-card lookup offers only cards of type VyrobokVlastnyNakup.
-            Dim query As New QueryHelper(queryZmatok.Where(Function(x) x.Typ = eTypKarty.VyrobokVlastnyNakup))
+            Dim query As New QueryHelper(queryZmatok.Where(Function(x) x.Typ = eTypKarty.VyrobokVlastnyNakup), Nothing)
             SpolFun.BindSearchLookUpEditLinq(BSearchLookUpEditKartaZmatku, "KatalogCisloNazov",
                 query,
                 "Zmatok!",
@@ -99,7 +99,7 @@ Partial Public Class uPanelEditKartaSkladova
 
         ' Both storage-position editors share one query over tSkladovaPozicia, so they offer the
         ' same positions.
-        Dim queryPoloha As New QueryHelper(FormKatalog.GetQuery(Of tSkladovaPozicia))
+        Dim queryPoloha As New QueryHelper(FormKatalog.GetQuery(Of tSkladovaPozicia), Nothing)
         SpolFun.BindSearchLookUpEditLinq(BLookUpEditPozVSklade, NameOf(tSkladovaPozicia.Nazov), queryPoloha, "SkladovaPozicia!", {"Nazov"}, ObjectKarta, 0, 750)
         SpolFun.BindSearchLookUpEditLinq(BLookUpEditPozVSklade2, NameOf(tSkladovaPozicia.Nazov), queryPoloha, "SkladovaPozicia2!", {"Nazov"}, ObjectKarta, 0, 750)
         SpolFun.BindImageComboBoxEditEnum(BImageComboBoxEditPLatnostKarty, GetType(ePlatnostKarty), "PlatnostKarty", ObjectKarta, False)

@@ -85,7 +85,7 @@ Partial Public Class uPanelGridKarta
         Using Uow As New UnitOfWorkEcoSun(ADE)
             AplikaciaWin.WaitCursorStart()
             Dim query = From k In New XPQuery(Of tKarta)(Uow)
-                        Select k.Katalog.Cislo, k.Katalog.EAN, k.Katalog.Nazov, k.Katalog.Hmotnost, k.Stav, Sklad = k.Sklad.Cislo, k.Sklad.Neviazany, k.CenaNakupBezDphNeviazana, k.Katalog.CenaNakupBezDph
+                        Select k.Katalog.Cislo, k.Katalog.EAN, k.Katalog.Nazov, k.Katalog.Hmotnost, k.Stav, Sklad = k.Sklad.Cislo, k.Sklad.Neviazany, CenaNakupBezDphNeviazana = k.CenaNakupBezDph, k.Katalog.CenaNakupBezDph
             ' The ordering by Cislo happens in memory after the query has been materialised.
             Dim vystupData = From k In query.ToList Order By k.Cislo
 

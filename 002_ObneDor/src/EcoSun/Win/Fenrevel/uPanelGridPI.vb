@@ -417,7 +417,7 @@ Public Class uPanelGridPI
     End Sub
 
     Private Sub BarButtonItem1_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonOcenitPrijmyZVyrob.ItemClick
-        Dim form = New OcenPrijmyZVyrobyOasis(Me.oAplikaciaWin, Data.eTpoh.oDagenerAutoPredkontUCTOVANIEPI)
+        Dim form = New OcenPrijmyZVyrobyOasis(Me.oAplikaciaWin, EcoSun.Data.eTpoh.oDagenerAutoPredkontUCTOVANIEPI)
         form.ShowDialog()
         Me.RefreshGrid()
     End Sub

@@ -506,10 +506,10 @@ Partial Public Class uPanelGridPol
     Private Sub EditPredkontaciaPolozky()
         If Me.JeEditMod Then
             If ParentObject IsNot Nothing Then
-                ZobrazPredkontaciuPolozky(DirectCast(EditPolozka, tPolFS), oAplikaciaWin, ParentObject.Session)
+                SpolfunOasis.ZobrazPredkontaciuPolozky(DirectCast(EditPolozka, tPolFS), oAplikaciaWin, ParentObject.Session)
             End If
         Else
-            ZobrazPredkontaciuPolozky(DirectCast(EditPolozka, tPolFS), oAplikaciaWin, Nothing)
+            SpolfunOasis.ZobrazPredkontaciuPolozky(DirectCast(EditPolozka, tPolFS), oAplikaciaWin, Nothing)
         End If
 
     End Sub

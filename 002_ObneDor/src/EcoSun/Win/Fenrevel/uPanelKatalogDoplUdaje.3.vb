@@ -55,7 +55,7 @@ Partial Public Class uPanelKatalogDoplUdaje
 
         ' The main supplier is chosen from the product's own supplier rows; the grid settings
         ' below let the user edit further suppliers through the Dodavatelia collection.
-        SpolFun.BindXpoLookup(bLookUpEditDodavatel, "Organizacia." & NameOf(tOrganizacia.Nazov), oEditKatalog.ObjektKatalog.Dodavatelia, NameOf(tMJPV.HlavnyDodavatel) & "!", {"Organizacia." & NameOf(tOrganizacia.Nazov), "KatalogoveCislo"}, oEditKatalog.BindingKatalog)
+        SpolFun.BindXpoLookup(bLookUpEditDodavatel, "Organizacia." & NameOf(tOrganizacia.Nazov), oEditKatalog.ObjektKatalog.Dodavatelia, NameOf(tKatalog.HlavnyDodavatel) & "!", {"Organizacia." & NameOf(tOrganizacia.Nazov), "KatalogoveCislo"}, oEditKatalog.BindingKatalog)
 
         bLookUpEditDodavatel.DataSourceMember = NameOf(tKatalog.Dodavatelia)
         bLookUpEditDodavatel.RelacnyObjektType = GetType(tOrganizacia)

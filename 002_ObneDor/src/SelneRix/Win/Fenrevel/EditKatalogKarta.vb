@@ -136,9 +136,9 @@ Public Class EditKatalogKarta
             DirectCast(EditObject, tKarta).Katalog.CenaNakupBezDphOn = lNovaCenaNakupnaON
             DirectCast(EditObject, tKarta).Katalog.PlatnostCenaNakup = lDokladDatum
         Else
-            DirectCast(EditObject, tKarta).CenaNakupBezDphNeviazana = NovaNakupnaCena
-            DirectCast(EditObject, tKarta).CenaNakupBezDphOnNeviazana = lNovaCenaNakupnaON
-            DirectCast(EditObject, tKarta).PlatnostCenaNakupNeviazana = lDokladDatum
+            DirectCast(EditObject, tKarta).CenaNakupBezDph = NovaNakupnaCena
+            DirectCast(EditObject, tKarta).CenaNakupBezDphOn = lNovaCenaNakupnaON
+            DirectCast(EditObject, tKarta).PlatnostCenaNakup = lDokladDatum
         End If
     End Sub
 

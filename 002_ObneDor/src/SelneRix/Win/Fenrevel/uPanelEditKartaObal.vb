@@ -57,8 +57,8 @@ Public Class uPanelEditKartaObal
         Dim neloaded As New ObneDor.Fw.Data.QueryHelper(FormKatalog.GetQuery(Of EcoSun.Data.tSkladovaPozicia)(), Nothing, $"New({NameOf(EcoSun.Data.tSkladovaPozicia.Oid)})")
         ' Both position lookups share one query that projects only Oid. The second one's layout
         ' item is in HiddenItems, so it is bound but not shown.
-        SpolFun.BindSearchLookUpEditLinq(BLookUpEditPozVSklade, NameOf(EcoSun.Data.tSkladovaPozicia.Nazov), neloaded, NameOf(EcoSun.Data.tKartaTovaroveSkupiny.SkladovaPozicia) & "!", {NameOf(EcoSun.Data.tSkladovaPozicia.Nazov)}, ObjectKarta)
-        SpolFun.BindSearchLookUpEditLinq(BLookUpEditPozVSklade2, NameOf(EcoSun.Data.tSkladovaPozicia.Nazov), neloaded, NameOf(EcoSun.Data.tKartaTovaroveSkupiny.SkladovaPozicia2) & "!", {NameOf(EcoSun.Data.tSkladovaPozicia.Nazov)}, ObjectKarta)
+        SpolFun.BindSearchLookUpEditLinq(BLookUpEditPozVSklade, NameOf(EcoSun.Data.tSkladovaPozicia.Nazov), neloaded, NameOf(EcoSun.Data.tKartaObal.SkladovaPozicia) & "!", {NameOf(EcoSun.Data.tSkladovaPozicia.Nazov)}, ObjectKarta)
+        SpolFun.BindSearchLookUpEditLinq(BLookUpEditPozVSklade2, NameOf(EcoSun.Data.tSkladovaPozicia.Nazov), neloaded, NameOf(EcoSun.Data.tKartaObal.SkladovaPozicia2) & "!", {NameOf(EcoSun.Data.tSkladovaPozicia.Nazov)}, ObjectKarta)
 
         '#############################################################
         ' vratny obal
