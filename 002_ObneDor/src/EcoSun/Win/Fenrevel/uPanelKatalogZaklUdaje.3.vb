@@ -32,7 +32,7 @@ Partial Class uPanelKatalogZaklUdaje
         ObneDor.Fw.Win.SpolFun.BindImageComboBoxEditEnum(BImageComboBoxEditTypKarty, GetType(eCharakterKarty), "Charakter", oEditKatalog.BindingKatalog)
         ' A catalogue variant binds the number and name editors to VariantKod and VariantNazov
         ' instead of Cislo and Nazov.
-        If oEditKatalog.ObjektKatalog.VariantTyp = tKatalog.eVariantTyp.variantKatalog Then
+        If oEditKatalog.ObjektKatalog.VariantTyp = tKatalog.eVariantTyp.[Variant] Then
             ObneDor.Fw.Win.SpolFun.BindXpoTextEdit(BButtonEditCislo, "VariantKod", oEditKatalog.BindingKatalog, oEditKatalog.ObjektKatalog)
             LayoutControlGroupKatalog.Text = "Katalóg - variant"
             ObneDor.Fw.Win.SpolFun.BindXpoTextEdit(BTextEditNazov, "VariantNazov", oEditKatalog.BindingKatalog, oEditKatalog.ObjektKatalog)
@@ -85,7 +85,7 @@ Partial Class uPanelKatalogZaklUdaje
         If oEditKatalog.AplikaciaData.SpolocneAppData.LorreRex Then
             layDopln1.Text = "Tavba"
             layDopln1.CustomizationFormText = "Tavba"
-            If oEditKatalog.ObjektKatalog.VariantTyp = tKatalog.eVariantTyp.variantKatalog Then
+            If oEditKatalog.ObjektKatalog.VariantTyp = tKatalog.eVariantTyp.[Variant] Then
                 laySumarnaKarta.ContentVisible = True
             End If
         End If

@@ -93,7 +93,7 @@ Partial Public Class uPanelPredajneCeny
             lSimpleLabelItem.Text = " "
         End If
         '
-        If lCenovaHladina = eCenoveHladiny.Nema Or lCharakterCeny = eCharakterCeny.Fixna Then
+        If lCenovaHladina = eCenoveHladiny.Žiadna_cena Or lCharakterCeny = eCharakterCeny.Fixna Then
             lBLabelPrirRealna.Text = ""
             lPresunCenu.Enabled = False
             lPrirazka.Enabled = False
