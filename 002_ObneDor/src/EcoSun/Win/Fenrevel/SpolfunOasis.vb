@@ -646,14 +646,14 @@ Namespace EcoSun.Win.Fenrevel
             Dim sklneviazaneMat As Boolean = lPolozka.SkladKarta.Sklad IsNot Nothing AndAlso lPolozka.SkladKarta.Sklad.Neviazany
 
             Select Case ADE.Nastavenia.UzivatelOasis.ZmenuCenyPredCenyVykonatPodla
-                Case eZmenaCenyNakupu.BezDph
+                Case eZmenaCenyNakupu.PoslednaNakupCena
                     If sklneviazaneMat Then
                         zCena = lPolozka.SkladKarta.CenaNakupBezDph
                     Else
                         zCena = lPolozka.SkladKarta.Katalog.CenaNakupBezDph
                     End If
 
-                Case eZmenaCenyNakupu.BezDphSpriemerovanou
+                Case eZmenaCenyNakupu.PoslednaNakupCenaON
                     If sklneviazaneMat Then
                         zCena = lPolozka.SkladKarta.CenaNakupBezDphOn
                     Else

@@ -76,10 +76,10 @@ Partial Public Class uPanelGridVe
                                 ' country code and the country name are tried in that order.
                                 ' Anything that does not match prints as Slovensko.
                                 If Not ([Enum].TryParse(Of FakturaTlacakFV)(vystupAdresy.Skratka2, faktura) OrElse [Enum].TryParse(Of FakturaTlacakFV)(vystupAdresy.StatKod, faktura) OrElse [Enum].TryParse(Of FakturaTlacakFV)(vystupAdresy.Stat, faktura)) OrElse (Not [Enum].IsDefined(GetType(FakturaTlacakFV), faktura)) Then
-                                    faktura = FakturaTlacakFV.Slovensko
+                                    faktura = FakturaTlacakFV.SK
                                 End If
                             Else
-                                faktura = FakturaTlacakFV.Slovensko
+                                faktura = FakturaTlacakFV.SK
                             End If
                             RaiseEvent Priebeh($"{i}/{xcolPodklDokl.Count} Export {vratenka.Cislo}", String.Empty, String.Empty, i, True, False)
                             Await SpolFunES.AutomatGenerovaniePDF(vratenka, Me, True, True, tempPath, False, faktura)

@@ -270,7 +270,7 @@ Partial Public Class uPanelGridVe
         ' Collective documents report the number of the FS document whose item points to this one
         ' through ZbernaPolozka. If no such item exists, CisloDL is used instead.
         If polozka.DokladVE.TypZbernehoDokladu = eTypZbernyDoklad.ZberHF Or polozka.DokladVE.TypZbernehoDokladu = eTypZbernyDoklad.ZberVoVŠeobecný Then
-            Dim tmpPolozkaFS As tPolFS = Uow.FindObject(Of tPolFS)(CriteriaOperator.Parse(String.Format("{0} = ?  ", tPolFS.Columns.ZbernaPolozka), polozka))
+            Dim tmpPolozkaFS As tPolFS = Uow.FindObject(Of tPolFS)(CriteriaOperator.Parse(String.Format("{0} = ?  ", NameOf(tPolFS.ZbernaPolozka)), polozka))
             If tmpPolozkaFS IsNot Nothing Then
                 ' A document number of 0 is written as an empty field, not "0".
                 pomStr = If(tmpPolozkaFS.DokladFS.Cislo = 0, "", tmpPolozkaFS.DokladFS.Cislo.ToString)      ' Stav 
