@@ -40,7 +40,7 @@ Public Class EditVykonovaNorma
         End If
 
 
-        BindXpoTextEdit(BCalcEditPoradoveCislo, tVykonovaNorma.C_PoradoveCislo)
+        BindXpoTextEdit(BCalcEditPoradoveCislo, NameOf(tVykonovaNorma.iPoradieRiadku))
 
         Dim OperacieQH As New QueryHelper(Of tVyrobnaOperacia)(EditUnitOfWork, Nothing, "New(Oid)")
         BindSearchLookUpEditLinq(BLookUpEditXnoOperacia, GetType(tVyrobnaOperacia), tVyrobnaOperacia.C_KodNazov, OperacieQH, "Operacia!", {tVyrobnaOperacia.C_Kod, tVyrobnaOperacia.C_Nazov, "$" + tVyrobnaOperacia.C_KodNazov})

@@ -43,7 +43,7 @@ Public Class EditVykonovaNormaNORTEVIK
             End If
         End If
 
-        BindXpoTextEdit(BCalcEditPoradoveCislo, NameOf(tVykonovaNorma.PoradoveCislo))
+        BindXpoTextEdit(BCalcEditPoradoveCislo, NameOf(tVykonovaNorma.iPoradieRiadku))
 
         Dim XnoOperacia = New QueryHelper(New DevExpress.Xpo.XPQuery(Of tVyrobnaOperacia)(EditUnitOfWork), Nothing, "New(Oid)", "", "")
         BindSearchLookUpEditLinq(BLookUpEditXnoOperacia, GetType(tVyrobnaOperacia), NameOf(tVyrobnaOperacia.KodNazov), XnoOperacia, "Operacia!",

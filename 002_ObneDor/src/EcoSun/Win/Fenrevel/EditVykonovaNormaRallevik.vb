@@ -52,7 +52,7 @@ Public Class EditVykonovaNormaRallevik
 
         End If
 
-        BindXpoTextEdit(BCalcEditPoradoveCislo, NameOf(tVykonovaNorma.PoradoveCislo))
+        BindXpoTextEdit(BCalcEditPoradoveCislo, NameOf(tVykonovaNorma.iPoradieRiadku))
 
 
         Dim vxnooperacia As New Fw.Data.QueryHelper(New DevExpress.Xpo.XPQuery(Of ObneDor.EcoSun.Data.tVyrobnaOperacia)(EditUnitOfWork), Nothing, "New(Oid)", "", "")

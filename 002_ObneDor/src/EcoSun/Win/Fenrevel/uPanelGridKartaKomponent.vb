@@ -89,7 +89,7 @@ Public Class uPanelGridKartaKomponent
             b.Enabled = False
             BarSubItemVyberAlternativy.AddItem(b)
         Else
-            For Each item In ed.Alternativy.OrderBy(Function(a) a.PoradieRiadku)
+            For Each item In ed.Alternativy.OrderBy(Function(a) a.iPoradieRiadku)
                 If item.Alternativa IsNot Nothing Then
                     Dim b As New DevExpress.XtraBars.BarButtonItem(BarManagerGrid, item.Alternativa.Katalog.CisloNazov)
                     Dim zn = (item.Alternativa, True)
