@@ -290,6 +290,7 @@ namespace DevExpress.Xpo.Helpers
                         }
                     }
                 case FunctionOperator f: return Function(obj, f, parentObj);
+                case JoinOperand j: return Join(obj, j);
             }
             throw new NotSupportedException("Cannot evaluate " + op.GetType().Name + " in memory");
         }
