@@ -11,7 +11,7 @@ Imports DevExpress.XtraBars
 Partial Public Class uPanelGridProjekt
     Inherits uPanelGridProjektUloha
 
-    Friend WithEvents btnExternyPristupLorvaZa As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExternyPristupLorvaZa As New DevExpress.XtraBars.BarButtonItem
 
     Private WithEvents gridViewPodpripady As bGridView
 
