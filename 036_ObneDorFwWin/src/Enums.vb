@@ -215,7 +215,7 @@ Public Enum EditMod
     Nova = Novy
     editNovy = Novy
     EditovanyZaznam = Oprava
-    <Global.System.ComponentModel.Browsable(False)> PridavanieRekordu = 1015
+    <Global.System.ComponentModel.Browsable(False)> PridavanieRekordu = Novy
     NovyZaznamDoSkupiny = Novy
     <Global.System.ComponentModel.Browsable(False)> Existujuci = 1016
     Modif = Oprava

@@ -150,6 +150,7 @@ namespace DevExpress.XtraTab
         protected override void OnSelectedIndexChanged(EventArgs e) { base.OnSelectedIndexChanged(e); FireIfChanged(); }
         void FireIfChanged()
         {
+            if (initializing) return;
             var cur = SelectedTabPage;
             if (cur == lastSelected) return;
             var prev = lastSelected; lastSelected = cur;

@@ -948,7 +948,7 @@ Namespace My.Resources
         Public ReadOnly Property Task_Mark_Completed() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Task_Mark_Completed", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return If(CType(obj, System.Drawing.Bitmap), New System.Drawing.Bitmap(16, 16)) ' the image is absent: a blank one (uPanelGridUloha adds it to its column image list)
             End Get
         End Property
 

@@ -8,7 +8,8 @@ namespace DevExpress.XtraLayout
 }
 namespace DevExpress.XtraTab
 {
-    public partial class XtraTabControl : ISupportInitialize { void ISupportInitialize.BeginInit() { } void ISupportInitialize.EndInit() { } }
+    // Between BeginInit and EndInit (the designer adding its pages) no page change is raised: the selected page is taken as it stands.
+    public partial class XtraTabControl : ISupportInitialize { bool initializing; void ISupportInitialize.BeginInit() { initializing = true; } void ISupportInitialize.EndInit() { initializing = false; lastSelected = SelectedTabPage; } }
 }
 namespace DevExpress.XtraBars
 {
