@@ -14,3 +14,13 @@ int SendMessageA(int hWnd, int msg, int wParam, int lParam)
 {
     return SendMessage(hWnd, msg, wParam, lParam);
 }
+
+/* ShowWindow: 036 bXtraForm.ShowWithoutActivate shows the wait, progress and list windows (Info) this way, so the
+ * caller keeps the focus. Mono's Windows Forms keeps its windows in its own X11 layer, which no native entry here can
+ * reach: the call is accepted and answered 0 ("was hidden before", as Windows answers for a window not yet shown),
+ * and the window stays as Windows Forms has it; the caller's work goes on. */
+int ShowWindow(int hWnd, int nCmdShow)
+{
+    (void)hWnd; (void)nCmdShow;
+    return 0;
+}
