@@ -217,18 +217,22 @@ Public Class NetBizRASTesty
     Public Sub EcoSunRAS_ZakaznikSaUloziASoZlavami()
         Dim id As Guid
         Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
-            Dim org As New tOrganizacia(uow) With {.Nazov = "Pekáreň Klas", .OdberatelskaZlava = 5}
+            Dim org As New tOrganizacia(uow) With {.Nazov = "Pekáreň Klas", .ICO = "11111111", .DIC = "2020111111", .OdberatelskaZlava = 5}
             Dim zlava As New tTovarOdberatelZlava(uow) With {.Organizacia = org, .Katalog = New tKatalog(uow) With {.Cislo = "ZL1", .Nazov = "Rožok"}, .Zlava = 12}
             uow.CommitChanges()
             id = org.Oid
         End Using
         Dim zakaznik = Firma("Pekáreň Klas s.r.o.", "31415926")
         zakaznik("CustomerId") = id
+        zakaznik("TaxIdentificationNumber") = "2020314159"
         Dim ulozenie = S.Posli("customer", zakaznik.ToString(), S.UrlEcoSunRAS)
         Assert.True(HttpStatusCode.OK = ulozenie.Stav, ulozenie.Telo)
         Assert.Equal(id.ToString(), JToken.Parse(ulozenie.Telo).Value(Of String)())
         Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
-            Assert.Equal("Pekáreň Klas s.r.o.", uow.GetObjectByKey(Of tOrganizacia)(id).Nazov)
+            Dim ulozena = uow.GetObjectByKey(Of tOrganizacia)(id)
+            Assert.Equal("Pekáreň Klas s.r.o.", ulozena.Nazov)
+            Assert.Equal("31415926", ulozena.ICO)
+            Assert.Equal("2020314159", ulozena.DIC)
         End Using
         Dim zlavy = S.Ziskaj($"customers/{id}/discounts", S.UrlEcoSunRAS)
         Assert.True(HttpStatusCode.OK = zlavy.Stav, zlavy.Telo)
@@ -319,5 +323,27 @@ Public Class NetBizRASTesty
         Assert.Equal("Skrutka M6", polia.Single(Function(p) p("title").ToString() = "Názov")("value").ToString())
         Assert.Equal("00: 15", polia.Single(Function(p) p("title").ToString() = "Stavy na skladoch")("value").ToString().Trim())
         Assert.Empty(JObject.Parse(S.Ziskaj("dorratix/product/1111111111111", S.UrlEcoSunRAS).Telo)("posts"))
+    End Sub
+
+    <Fact>
+    Public Sub EcoSunRAS_DorraTixDokladObjednavky()
+        Produkt("DT2", "Matica M6", stav:=20)
+        Dim id = Guid.NewGuid()
+        Dim zapis = S.Posli("order", New JObject From {{"OrderId", id}, {"OrderNumber", "W044-DT"}, {"Customer", Firma("Sklad Sever s.r.o.", "13131313")},
+            {"Items", New JArray From {Polozka("DT2", 4)}}}.ToString(), S.UrlEcoSunRAS)
+        Assert.True(HttpStatusCode.OK = zapis.Stav, zapis.Telo)
+        Dim cislo As Long
+        Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
+            cislo = uow.GetObjectByKey(Of tDokladODPFV)(id).CisloOBJ
+        End Using
+        Dim doklad = S.Ziskaj($"dorratix/document/OD-{cislo}/SKENER1", S.UrlEcoSunRAS)
+        Assert.True(HttpStatusCode.OK = doklad.Stav, doklad.Telo)
+        Dim riadok = JArray.Parse(doklad.Telo).Single()
+        Assert.Equal($"OD-{cislo}", riadok("cisobj").ToString())
+        Assert.Equal("DT2", riadok("cisskk").ToString())
+        Assert.Equal("4", riadok("qtypoz").ToString())
+        Using uow As New UnitOfWorkEcoSun(S.Prostredie.App)
+            Assert.Equal("SKENER1", uow.GetObjectByKey(Of tDokladODPFV)(id).NazovStiahnutyScan)
+        End Using
     End Sub
 End Class

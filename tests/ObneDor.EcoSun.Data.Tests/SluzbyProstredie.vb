@@ -24,7 +24,7 @@ Public Class SluzbyProstredie
         WebRequest.DefaultWebProxy = New WebProxy(Proxy.Address)
         ' The own organisation (the parameters' VlastnaOrganizacia), which a new document reads.
         Using uow As New UnitOfWorkEcoSun(App)
-            Dim firma As New tOrganizacia(uow) With {.Nazov = "Vlastná firma s.r.o.", .ICO = "31333532", .DIC = "2020000001", .ICDPH = "SK2020000001"}
+            Dim firma As New tOrganizacia(uow) With {.Nazov = "Vlastná firma s.r.o.", .ICO = "31333532", .ICDPH = "SK2020000001"}
             uow.CommitChanges()
             App.Nastavenia.Global.VlastnaOrganizacia = App.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
         End Using

@@ -163,6 +163,7 @@ Public Class SluzbyTesty
                 Dim sk As New tStat(uow) With {.Skratka2 = "SK"}
                 Dim ja = uow.GetObjectByKey(Of tOrganizacia)(p.App.Nastavenia.Global.VlastnaOrganizacia.Oid)
                 ja.FakturacnaAdresa = New tAdresa(uow) With {.Ulica = "Hlavná 1", .Mesto = "Košice", .PSC = "04001", .Stat = sk}
+                ja.DIC = "2020000001"
                 Dim eur As New tMena(uow) With {.KodMeny = "EUR"}
                 Dim typ As New tDokladTyp(uow) With {.Kod = "FV", .Nazov = "Faktúry vydané", .TypPohybu = New tTypPohybu(uow) With {.Kod = 200, .Nazov = "Výdaj externý"}}
                 Dim sadzba As New tDphSadzba(uow) With {.Percento = 23D, .TypDph = eDphTyp.Základná}

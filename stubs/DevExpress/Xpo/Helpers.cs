@@ -64,7 +64,8 @@ namespace DevExpress.Xpo.Helpers
                 if (m == null) throw new InvalidOperationException("Property '" + name + "' of '" + path + "' not found in " + ci.FullName);
                 ownerClass = ci;
                 if (i == parts.Length - 1) return Tuple.Create(m, a);
-                var rt = m.ReferenceType ?? throw new InvalidOperationException("Property '" + name + "' of '" + path + "' is not a reference");
+                // XPO's ObjectType member refers to XPObjectType (the stand-in keeps its key number): "ObjectType.TypeName" joins that table.
+                var rt = m.ReferenceType ?? (m is DevExpress.Xpo.Metadata.Helpers.ObjectTypeField ? session.GetClassInfo(typeof(XPObjectType)) : null) ?? throw new InvalidOperationException("Property '" + name + "' of '" + path + "' is not a reference");
                 if (i == parts.Length - 2 && (parts[i + 1] == rt.KeyProperty?.Name || parts[i + 1] == "This")) return Tuple.Create(m, a);
                 var prefix = string.Join(".", parts.Take(i + 1));
                 if (!joins.TryGetValue(prefix, out var j))

@@ -354,10 +354,10 @@ namespace DevExpress.Xpo.Metadata
         public abstract void SetValue(object theObject, object theValue);
         public object GetStoreValue(object theObject) { var v = GetValue(theObject); return Converter != null ? Converter.ConvertToStorageType(v) : v; }
         public void SetStoreValue(object theObject, object value) { SetValue(theObject, Converter != null ? Converter.ConvertFromStorageType(value) : value); }
-        public virtual bool GetModified(object theObject) => theObject is PersistentBase pb && pb.modifiedOld.ContainsKey(Name);
-        public virtual object GetOldValue(object theObject) => theObject is PersistentBase pb && pb.modifiedOld.TryGetValue(Name, out var v) ? v : GetValue(theObject);
+        public virtual bool GetModified(object theObject) => theObject is PersistentBase pb && pb.ChangedSinceStored(this);
+        public virtual object GetOldValue(object theObject) => theObject is PersistentBase pb && (pb.modifiedOld.TryGetValue(Name, out var v) || (pb.storedValues != null && pb.storedValues.TryGetValue(Name, out v))) ? v : GetValue(theObject);
         public virtual void SetModified(object theObject, object oldValue) { if (theObject is PersistentBase pb && !pb.modifiedOld.ContainsKey(Name)) pb.modifiedOld[Name] = oldValue; }
-        public virtual void ResetModified(object theObject) { (theObject as PersistentBase)?.modifiedOld.Remove(Name); }
+        public virtual void ResetModified(object theObject) { if (!(theObject is PersistentBase pb)) return; pb.modifiedOld.Remove(Name); if (pb.storedValues != null && pb.storedValues.ContainsKey(Name)) pb.storedValues[Name] = GetValue(pb); }
         public bool IsMappingClass(XPClassInfo ci) => Owner == ci;
         public IEnumerable<XPMemberInfo> SubMembers => Enumerable.Empty<XPMemberInfo>();
         internal DBColumn MakeColumn()

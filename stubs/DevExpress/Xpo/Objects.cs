@@ -30,6 +30,12 @@ namespace DevExpress.Xpo
     public abstract partial class PersistentBase : Helpers.ISessionProvider, IXPObject, INotifyPropertyChanged, IComparable, IXPCustomPropertyStore, IXPModificationsStore, IXPInvalidateableObject
     {
         internal readonly Dictionary<string, object> modifiedOld = new Dictionary<string, object>();
+        // The persistent members' values as last loaded or saved: a member assigned without SetPropertyValue/OnChanged
+        // (a field-backed or auto property) that differs from it is written too, as XPO writes the object's members
+        // (XPO's own service members — ObjectType, GCRecord, lock — are written only when XPO itself marks them).
+        internal Dictionary<string, object> storedValues;
+        internal void RememberStored(Metadata.XPMemberInfo m, object value) { (storedValues ?? (storedValues = new Dictionary<string, object>()))[m.Name] = value; }
+        internal bool ChangedSinceStored(Metadata.XPMemberInfo m) => modifiedOld.ContainsKey(m.Name) || (!m.IsService && storedValues != null && storedValues.TryGetValue(m.Name, out var v) && !Equals(v, m.GetValue(this)));
         readonly Dictionary<string, object> store = new Dictionary<string, object>();
         internal readonly Dictionary<string, XPBaseCollection> collections = new Dictionary<string, XPBaseCollection>();
         Session session;

@@ -381,6 +381,7 @@ namespace DevExpress.Xpo
                     if (rt != null) v = v == null ? null : GetObjectByKey(rt, v);
                     else if (m.Converter != null) v = m.Converter.ConvertFromStorageType(ValueConvert.To(v, m.Converter.StorageType));
                     m.SetValue(obj, v);
+                    pb?.RememberStored(m, v == null || v is DBNull ? null : rt != null || m.Converter != null ? v : ValueConvert.To(v, m.MemberType));
                 }
             }
             finally { pb?.SetLoading(false); pb?.modifiedOld.Clear(); }
@@ -632,7 +633,7 @@ namespace DevExpress.Xpo
         {
             if (committing) return;
             BeforeFlushChanges?.Invoke(this, new SessionManipulationEventArgs(this));
-            committing = true;
+            committing = true; pendingStored.Clear();
             var saved = new List<object>(); var deleted = new List<object>();
             try
             {
@@ -676,7 +677,7 @@ namespace DevExpress.Xpo
                     else
                     {
                         var members = GetPropertiesListForUpdateInsert(o, true, false).Where(m => !m.IsKey && m != ci.OptimisticLockField && m.IsPersistent).ToList();
-                        if (pb != null && !TrackAllMembers) members = members.Where(m => pb.modifiedOld.ContainsKey(m.Name)).ToList();
+                        if (pb != null && !TrackAllMembers) members = members.Where(pb.ChangedSinceStored).ToList();
                         if (members.Count == 0) continue;
                         var upd = new UpdateStatement(ci.Table, "N0");
                         foreach (var m in members) AddSet(upd, m, o);
@@ -730,6 +731,7 @@ namespace DevExpress.Xpo
                     pb?.SetLoading(true); try { ci.OptimisticLockField.SetValue(t.Item1, t.Item2); } finally { pb?.SetLoading(false); }
                 }
                 toSave.Clear(); toDelete.Clear();
+                foreach (var t in pendingStored) t.Item1.RememberStored(t.Item2, t.Item3);
                 foreach (var o in saved)
                 {
                     var pb = o as PersistentBase;
@@ -756,13 +758,15 @@ namespace DevExpress.Xpo
         /// <summary>Whether updates carry every member (not only the modified ones).</summary>
         protected virtual bool TrackAllMembers => false;
         static readonly object pendingRef = new object();
+        readonly List<Tuple<PersistentBase, XPMemberInfo, object>> pendingStored = new List<Tuple<PersistentBase, XPMemberInfo, object>>(); // written values, the stored ones once the flush succeeds
         void AddSet(ModificationStatement st, XPMemberInfo m, object o)
         {
             var col = new QueryOperand(m.MappingField, null);
             object v;
             var rt = m.ReferenceType;
-            if (rt != null) { var r = m.GetValue(o); v = r == null ? null : (object)new PendingKey(this, r); }
-            else v = m.GetStoreValue(o);
+            var cur = m.GetValue(o); if (o is PersistentBase pbs) pendingStored.Add(Tuple.Create(pbs, m, cur));
+            if (rt != null) v = cur == null ? null : (object)new PendingKey(this, cur);
+            else v = m.Converter != null ? m.Converter.ConvertToStorageType(cur) : cur;
             st.Operands.Add(col); st.Parameters.Add(new ParameterValue { Value = v });
         }
         sealed class PendingKey { public readonly Session S; public readonly object Obj; public PendingKey(Session s, object o) { S = s; Obj = o; } }
