@@ -107,6 +107,10 @@ Public Enum eJUpohyb
     GrantoveVydavky = 31
     AkciePodniky = 32
     Riadok41SumarPodlaDohod = 41
+    ' g012f: 012 GridPenaznyDennikPolSocialnyFond's social-fund columns (another version); no column here has a clear match
+    FO_Zakladny_fond_za_patricny_rok = 951
+    FO_Socialny_fond_vyuziti_vo_vlastnej_rezii = 952
+    FO_Socialny_fond_vyuziti_s_DPS = 953
 End Enum
 ''' <summary> Šírka účtovnej osnovy </summary>
 Public Enum eJUTypLicApp

@@ -348,6 +348,13 @@ Public Enum eUZFOdruh
     UZ_riadna = 0
     UZ_mimoriadna = 1
     UZ_priebežná = 2
+    ' g012f: 012 EditUctZavVykazJU's kinds of filing (original, corrective, supplementary), in its two versions' names
+    pôvodná = 10
+    opravná = 11
+    dodatočná = 12
+    PUuz01 = pôvodná
+    PUuz02 = opravná
+    PUuz03 = dodatočná
 End Enum
 
 Public Enum eUctZavTypDefinicie
@@ -1058,6 +1065,9 @@ Public Enum eTypPohybuMajetok
     ZostatkovaCena = 909
     ePrevodPrecinenieOdpisok = 910
     ePrevodPrecineniePripisok = 911
+    ' g012f: 012 TlacakPuInventurnySupis's two final-depreciation kinds (another version), which its sums leave out
+    OdpisovanieKoncoveUctovanie = 912
+    OdpisovanieKoncoveNaklady = 913
 End Enum
 
 Public Enum eTypVycisleniaSpisu

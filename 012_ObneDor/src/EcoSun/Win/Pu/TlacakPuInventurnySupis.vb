@@ -95,7 +95,7 @@ Public Class TlacakPuInventurnySupis
   End Function
 
   Public Overrides Sub ChcemPridatVlastne()
-    If Me.oTlacakTree.TypStav = eTypStav.Platny Then
+    If Me.oTlacakTree.TypStav = eTypStav.MaVlastne Then
       Select Case Me.oTlacakTree.ParentIndex
         Case 911
           MyBase.PridajVlastne(Me.oTlacakTree, "RPT_Majetok_InventurnySupis")
@@ -204,8 +204,8 @@ Public Class TlacakPuInventurnySupis
     Dim lPohybyMajetkovejPolozky As IEnumerable(Of tPohybMajetok) = (From x As tPohybMajetok In
                                                                      majetkovaPolozka.Pohyby
                                                                    Where x.Datum <= Me.DateEditDatumSupis.DateTime.Date And
-                                                                     Not (x.DruhPohybu.Typ = eTypPohybu.OdpisovanieKoncoveUctovanie Or
-                                                                          x.DruhPohybu.Typ = eTypPohybu.OdpisovanieKoncoveNaklady)
+                                                                     Not (x.DruhPohybu.Typ = eTypPohybuMajetok.OdpisovanieKoncoveUctovanie Or
+                                                                          x.DruhPohybu.Typ = eTypPohybuMajetok.OdpisovanieKoncoveNaklady)
                                                                    Select x)
     Dim lHodnotaUctovna As Decimal = 0
     For Each lPohybMajetkovejPolozky In lPohybyMajetkovejPolozky
@@ -221,8 +221,8 @@ Public Class TlacakPuInventurnySupis
     Dim lPohybyMajetkovejPolozky As IEnumerable(Of tPohybMajetok) = (From x As tPohybMajetok In
                                                                      majetkovaPolozka.Pohyby
                                                                    Where x.Datum <= Me.DateEditDatumSupis.DateTime.Date And
-                                                                     Not (x.DruhPohybu.Typ = eTypPohybu.OdpisovanieKoncoveUctovanie Or
-                                                                          x.DruhPohybu.Typ = eTypPohybu.OdpisovanieKoncoveNaklady)
+                                                                     Not (x.DruhPohybu.Typ = eTypPohybuMajetok.OdpisovanieKoncoveUctovanie Or
+                                                                          x.DruhPohybu.Typ = eTypPohybuMajetok.OdpisovanieKoncoveNaklady)
                                                                    Select x)
     Dim lCiastka As Decimal = 0
     For Each lPohybMajetkovejPolozky In lPohybyMajetkovejPolozky

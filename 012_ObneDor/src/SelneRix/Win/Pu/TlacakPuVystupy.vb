@@ -18,7 +18,7 @@ Public Class TlacakPuVystupy
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
-        Me.TypTlacenia = eTypTlaceniaTlacak.Vyuctovacie
+        Me.TypTlacenia = eTypTlaceniaTlacak.Report
         ' tempDirectory and Uow are set only in the parameterised constructor. The parameterless
         ' one leaves them unset.
         Me.tempDirectory = AplikaciaData.Cesty.DefaultDir(Fw.Base.Cesty.eTypDefault.AplikacnaData, Fw.Base.EnumDefDir.Temp)
@@ -58,7 +58,7 @@ Public Class TlacakPuVystupy
         ' to Samostatne first.
         If MyBase.Tlac(odkial, cotlacim) Then
             If MyBase.JeToMojPanel Then
-                Me.OdkialTlacim = eGroupNastavenieTlace.Samostatne
+                Me.OdkialTlacim = eGroupNastavenieTlace.PodlaGridu
                 Me.PripravMainKolekciu(odkial)
             Else
                 Me.PripravMainKolekciu(odkial)
@@ -81,9 +81,9 @@ Public Class TlacakPuVystupy
                     ' with Kvartal 2 gives Parameter1 "2". For any other TypObdobia, Parameter1 is
                     ' left as it was.
                     If lKontrolnyVykaz IsNot Nothing Then
-                        If lKontrolnyVykaz.TypObdobia = ObneDor.EcoSun.Data.eKontrolnyPlatca.Štvrtročný Then
+                        If lKontrolnyVykaz.TypObdobia = ObneDor.EcoSun.Data.eKontrolnyPlatca.Kvartálny Then
                             Me.parentTlacakParam.objtParametreReport.Parameter1 = lKontrolnyVykaz.Kvartal.ToString
-                        ElseIf lKontrolnyVykaz.TypObdobia = ObneDor.EcoSun.Data.eKontrolnyPlatca.Mesačny Then
+                        ElseIf lKontrolnyVykaz.TypObdobia = ObneDor.EcoSun.Data.eKontrolnyPlatca.Mesačný Then
                             Me.parentTlacakParam.objtParametreReport.Parameter1 = lKontrolnyVykaz.Mesiac.ToString
                         End If
                         Me.parentTlacakParam.objtParametreReport.Parameter2 = lKontrolnyVykaz.Rok.ToString
@@ -477,7 +477,7 @@ Public Class TlacakPuVystupy
                                                    Group By rp.Definicia, rp.Definicia.Skupina Into rpg = Group
                                                    Select New With {Definicia.Skupina} Distinct).ToList()
                         For Each lItem In xQueryObjectSkupina.OrderBy(Function(x) x.Skupina)
-                            If Fw.Data.DataSpolFun.MaHodnotu(lItem.Skupina) AndAlso lItem.Skupina <> ObneDor.EcoSun.Data.eSkupinaVykazuDPH.ZiadnyRiadok Then
+                            If Fw.Data.DataSpolFun.MaHodnotu(lItem.Skupina) AndAlso lItem.Skupina <> ObneDor.EcoSun.Data.eSkupinaVykazuDPH.Žiadny Then
                                 Me.BCheckedComboBoxEditRiadkyPrehladu.Properties.Items.Add(Fw.Base.Retazce.GetEnumDescription(lItem.Skupina))
                             End If
                         Next
