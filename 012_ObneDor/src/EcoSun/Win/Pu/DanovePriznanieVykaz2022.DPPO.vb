@@ -306,10 +306,10 @@ Namespace EcoSun.Win.Pu
             ' The two payment-method checkboxes are not bound. They are set once from the stored
             ' text value, which must match an enum text exactly. Any other value, including an
             ' empty one, leaves both unchecked. This method never writes them back to the return.
-            If EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.UcetDruhStrany_EnumText Then
+            If EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Na_účet Then
                 BChs13ziadamUcet.Checked = True
                 BChs13ziadamPoukazkou.Checked = False
-            ElseIf EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poukazka_EnumText Then
+            ElseIf EditObjectDP.S13sposobPlatby = eDppoSposobPlatby.Poštovou_poukážkou Then
                 BChs13ziadamUcet.Checked = False
                 BChs13ziadamPoukazkou.Checked = True
             Else

@@ -749,7 +749,7 @@ Partial Class EditDanovePriznanieVykaz2022
         '
         'BarButtonItemNapocetVlOrg
         '
-        Me.BarButtonItemNapocetVlOrg.BarManager = Me.BarManagerEdit
+        Me.BarButtonItemNapocetVlOrg.Manager = Me.BarManagerEdit
         Me.BarButtonItemNapocetVlOrg.Caption = "Napočet z vl. org."
         Me.BarButtonItemNapocetVlOrg.Id = 940
         Me.BarButtonItemNapocetVlOrg.ImageOptions.Image = Global.ObneDor.My.Resources.Ribbon.EasyToLarge_16x16

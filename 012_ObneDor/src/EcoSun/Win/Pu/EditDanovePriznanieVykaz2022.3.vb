@@ -199,9 +199,9 @@ Partial Public Class EditDanovePriznanieVykaz2022
         If BChs13ziadamUcet.Checked Then
             EditObjectDP.S13sposobPlatby = Data.eDppoSposobPlatby.Na_účet
         ElseIf BChs13ziadamPoukazkou.Checked Then
-            EditObjectDP.S13sposobPlatby = Data.eDppoSposobPlatby.Poukazke
+            EditObjectDP.S13sposobPlatby = Data.eDppoSposobPlatby.Poštovou_poukážkou
         Else
-            EditObjectDP.S13sposobPlatby = Data.eDppoSposobPlatby.VlastnyVypocet
+            EditObjectDP.S13sposobPlatby = Data.eDppoSposobPlatby.Nič
         End If
     End Sub
 
