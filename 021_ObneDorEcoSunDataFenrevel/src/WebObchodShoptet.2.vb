@@ -113,7 +113,7 @@ Partial Public Class WebObchodShoptet
             Return False
         End If
 
-        If obj.Zdroj <> eZdrojOBJD.Eshop_Prijata Then
+        If obj.Zdroj <> eZdrojOBJD.Eshop Then
             zapisLog($"Export stavu obj. ({obj.CisloOBJ}) - neodosiela sa - nie je z eshopu ")
             Return False
         End If

@@ -35,7 +35,7 @@ Partial Public Class WebObchodShoptet
         If Not WebZaznam.KartyExpSklady.IsEmpty Then
             Dim cenyNaKarte As New CenyNaKarte(False) With {.ZaDatum = Today,
                                                             .CenovaHladina = WebZaznam.KartyExpCena,
-                                                            .CenaVypocet = eDphVypocet.BezDPH}
+                                                            .CenaVypocet = eDphVypocet.Zdola}
             Dim kartySklady As New List(Of tKarta)
             For Each sklad In sklady
                 Dim kartyNaSklade = From karta In New XPQuery(Of tKarta)(Uow)
@@ -62,12 +62,12 @@ Partial Public Class WebObchodShoptet
             Else
                 ' Cards of catalogue items that are not variants are merged into one entry per
                 ' catalogue item.
-                Dim cartsNoVariants = (From tk In kartySklady Where tk.Katalog.VariantTyp <> tKatalog.eVariantTyp.Varianta Group tk By tk.Katalog Into grouped = Group Select grouped.ToList()).ToList
+                Dim cartsNoVariants = (From tk In kartySklady Where tk.Katalog.VariantTyp <> tKatalog.eVariantTyp.[Variant] Group tk By tk.Katalog Into grouped = Group Select grouped.ToList()).ToList
                 listKarty.AddRange(cartsNoVariants)
 
                 ' Each variant card adds one entry that holds its parent card, not the variant
                 ' itself.
-                Dim cartsVariants = (From tk In kartySklady Where tk.Katalog.VariantTyp = tKatalog.eVariantTyp.Varianta AndAlso tk.VariantRodic IsNot Nothing Select New List(Of tKarta)({tk.VariantRodic})).ToList
+                Dim cartsVariants = (From tk In kartySklady Where tk.Katalog.VariantTyp = tKatalog.eVariantTyp.[Variant] AndAlso tk.VariantRodic IsNot Nothing Select New List(Of tKarta)({tk.VariantRodic})).ToList
                 listKarty.AddRange(cartsVariants)
 
 
@@ -118,7 +118,7 @@ Partial Public Class WebObchodShoptet
         Else
             kartyNaExport = From karta In New XPQuery(Of tKarta)(Uow)
                             Where sklady.Contains(karta.Sklad) _
-                            AndAlso karta.Katalog.VariantTyp = eVariantTyp.Varianta _
+                            AndAlso karta.Katalog.VariantTyp = eVariantTyp.[Variant] _
                             AndAlso karta.VariantRodic IsNot Nothing
         End If
 
@@ -136,7 +136,7 @@ Partial Public Class WebObchodShoptet
                     kartaVariantVarianty = From k In kartyNaExport Where k.Katalog.SkupinovaOid = kartaVariantRodic.Katalog.Oid
                 Else
                     kartaVariantRodic = jedinecna.Where(Function(k) k.Katalog.KusovaEvidencia = False).FirstOrDefault
-                    kartaVariantVarianty = From k In kartyNaExport Where k.Katalog.VariantTyp = eVariantTyp.Varianta AndAlso k.VariantRodic Is kartaVariantRodic
+                    kartaVariantVarianty = From k In kartyNaExport Where k.Katalog.VariantTyp = eVariantTyp.[Variant] AndAlso k.VariantRodic Is kartaVariantRodic
                 End If
             End If
 

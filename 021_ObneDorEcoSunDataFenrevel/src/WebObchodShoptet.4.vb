@@ -162,9 +162,9 @@ Partial Public Class WebObchodShoptet
             If ExportovatItemProperty(shopItem, "CATEGORIES") Then
 
                 Select Case WebZaznam.ObjExportovanieKategorie
-                    Case tWebObchod.eExportovanieKategorie.Kategorie_ESHOP
+                    Case tWebObchod.eExportovanieKategorie.StromMultikategorii
 
-                        If kat.StromKategoriiOid.IsNotEmpty Then
+                        If kat.CheckedOid.IsNotEmpty Then
 
                             Dim categories = (New tKategorieStromHelper).DajMultikategorieKataloguVEshopovomFormate(kat)
 
@@ -177,7 +177,7 @@ Partial Public Class WebObchodShoptet
                             End If
                         End If
 
-                    Case tWebObchod.eExportovanieKategorie.Skupiny_Katalogov
+                    Case tWebObchod.eExportovanieKategorie.SkupinaNazov
 
                         If Not String.IsNullOrEmpty(kat.KartaSkupina?.Nazov) Then
                             shopItem.CATEGORIES = New List(Of String)
@@ -187,7 +187,7 @@ Partial Public Class WebObchodShoptet
                         End If
 
 
-                    Case tWebObchod.eExportovanieKategorie.Kategorie_KAT
+                    Case tWebObchod.eExportovanieKategorie.Kategorie1az5
                         Dim kategorie = {kat.Kategoria1?.Nazov, kat.Kategoria2?.Nazov, kat.Kategoria3?.Nazov, kat.Kategoria4?.Nazov, kat.Kategoria5?.Nazov}
                         ' Null and whitespace-only names are dropped, and the order Kategoria1
                         ' to Kategoria5 is kept. CATEGORIES stays Nothing if none remain.
@@ -398,7 +398,7 @@ Partial Public Class WebObchodShoptet
         If hodnota IsNot Nothing AndAlso (Not TypeOf hodnota Is String OrElse hodnota.ToString.IsNotEmpty) Then
             Dim property1 = shopItemType.GetProperty(propertyName)
             'nastav hodnotu iba pri exportovanych tagoch
-            Dim exportovane = exportovaneTagy.Where(Function(t) t.TagName = propertyName).Select(Function(t) t.Exportovat).FirstOrDefault
+            Dim exportovane = exportovaneTagy.Where(Function(t) t.Nazov = propertyName).Select(Function(t) t.Exportovat).FirstOrDefault
             If exportovane Then
                 property1.SetValue(item, hodnota, Nothing)
             End If
@@ -412,7 +412,7 @@ Partial Public Class WebObchodShoptet
         Dim property1 = shopItemType.GetProperty(propertyName)
 
         ' A tag missing from exportovaneTagy means the property is not exported.
-        Dim exportovane = exportovaneTagy.Where(Function(t) t.TagName = propertyName).Select(Function(t) t.Exportovat).FirstOrDefault
+        Dim exportovane = exportovaneTagy.Where(Function(t) t.Nazov = propertyName).Select(Function(t) t.Exportovat).FirstOrDefault
 
         Return exportovane
 
@@ -425,7 +425,7 @@ Partial Public Class WebObchodShoptet
             ' ShopItem.
             Dim itemType As Type = objekt.GetType
             Dim property1 = itemType.GetProperty(propertyName)
-            Dim exportovane = exportovaneTagy.Where(Function(t) t.TagName = propertyName).Select(Function(t) t.Exportovat).FirstOrDefault
+            Dim exportovane = exportovaneTagy.Where(Function(t) t.Nazov = propertyName).Select(Function(t) t.Exportovat).FirstOrDefault
             If exportovane Then
                 property1.SetValue(objekt, hodnota, Nothing)
             End If

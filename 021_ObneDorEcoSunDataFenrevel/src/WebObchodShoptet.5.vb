@@ -75,7 +75,7 @@ Partial Public Class WebObchodShoptet
 
             cenyNaKarte.ZaDatum = Now.Date
             cenyNaKarte.CenovaHladina = WebZaznam.KartyExpCena
-            cenyNaKarte.CenaVypocet = eDphVypocet.BezDPH
+            cenyNaKarte.CenaVypocet = eDphVypocet.Zdola
             ' Must be set before the card price properties are read in the loop below.
             Uow.PomocnyObjekt = cenyNaKarte
             For Each lSklad As tSklad In lSkladyExp
@@ -97,7 +97,7 @@ Partial Public Class WebObchodShoptet
                         ' item can get a different price depending on which warehouse is met
                         ' first.
                         If lSklad.Neviazany Then
-                            cenaNah2 = karta.CenaNakupBezDphNeviazana
+                            cenaNah2 = karta.CenaNakupBezDph
                         Else
                             cenaNah2 = karta.Katalog.CenaNakupBezDph
                         End If
@@ -145,8 +145,8 @@ Partial Public Class WebObchodShoptet
 
             ' Only these two variant types become top-level items; items of any other type are
             ' left out of the file.
-            If kar.Key.VariantTyp = tKatalog.eVariantTyp.NEVARIANT OrElse
-                kar.Key.VariantTyp = tKatalog.eVariantTyp.Varianty Then
+            If kar.Key.VariantTyp = tKatalog.eVariantTyp.Ziadny OrElse
+                kar.Key.VariantTyp = tKatalog.eVariantTyp.Sumarny Then
                 ' Counts only the items written, for the log line.
                 pocet += 1
                 PridajVystupRiadokOpen("SHOPITEM", 1)

@@ -101,7 +101,7 @@ Partial Public Class WebObchodShoptet
 		SpustitExport = True
 
 		Select Case WebZaznam.TypSpracovania
-			Case tWebObchod.eTypSpracovania.spracovaniaFeed
+			Case tWebObchod.eTypSpracovania.SkladoveKarty
 
 				' The feed always has the same name, so each export overwrites the previous
 				' file.
@@ -111,7 +111,7 @@ Partial Public Class WebObchodShoptet
 				Select Case WebZaznam.Typ
 					Case tWebObchod.eTyp.Shoptet
 						SpracujDataAVytvorXML(XmlPath)
-					Case tWebObchod.eTyp.ShoptetSpecial
+					Case tWebObchod.eTyp.ShoptetFeed
 						Dim dataNaSpracovanie As Dictionary(Of tKatalog, tStavCena) = PripravDataPreXMLSpecial()
 						PoskladajXmlSuborSpecial(XmlPath, dataNaSpracovanie)
 				End Select
@@ -119,7 +119,7 @@ Partial Public Class WebObchodShoptet
 				' odoslanie súboru na FTP server
 				PosliSuborNaFTP(SpustitExport, pChyba, XmlPath, WebZaznam.PoUspesnomOdoslaniNaFtpOdstranLokalneXml)
 
-			Case tWebObchod.eTypSpracovania.TU_spracujStavyObjednavok ' 5
+			Case tWebObchod.eTypSpracovania.StavyObjednavok ' 5
 				SpustitExport = SpracujExportStavovObj(pChyba)
 		End Select
 
