@@ -323,7 +323,7 @@ Partial Public Class WebObchodVFP
                 vrat.PravnySubjekt = EnumPravnySubjekt.Zahranicny_partner
 
             Case Else
-                vrat.PravnySubjekt = EnumPravnySubjekt.Neuvedeny
+                vrat.PravnySubjekt = EnumPravnySubjekt.Nezaradený
 
         End Select
 
@@ -396,10 +396,10 @@ Partial Public Class WebObchodVFP
 
         ' Country is not part of the match, so the same street, city and postal code in another
         ' country reuse the existing address.
-        Dim vrat = CType(pOrganizacia.GetMemberValue(NameOf(pOrganizacia.Adresy)), XPCollectionSun).OfType(Of tAdresa).Where(Function(o) o.Ulica.IsEqualTo(Ulica) And o.Mesto.IsEqualTo(Mesto) And o.PSC.IsEqualTo(PSC)).FirstOrDefault()
+        Dim vrat = CType(pOrganizacia.GetMemberValue(NameOf(tOrganizacia.Adresy)), XPCollectionSun).OfType(Of tAdresa).Where(Function(o) o.Ulica.IsEqualTo(Ulica) And o.Mesto.IsEqualTo(Mesto) And o.PSC.IsEqualTo(PSC)).FirstOrDefault()
         If vrat Is Nothing Then
             vrat = SpustitImportObjednavkaVratAdresuNovu(Ulica, Mesto, PSC, pStat)
-            CType(pOrganizacia.GetMemberValue(NameOf(pOrganizacia.Adresy)), XPCollectionSun).Add(vrat)
+            CType(pOrganizacia.GetMemberValue(NameOf(tOrganizacia.Adresy)), XPCollectionSun).Add(vrat)
             ' The first address added to an organisation without one becomes its billing address.
             If pOrganizacia.FakturacnaAdresa Is Nothing Then pOrganizacia.FakturacnaAdresa = vrat
         End If
@@ -471,7 +471,7 @@ Partial Public Class WebObchodVFP
 
         ' A match needs the same type and exactly the same text, with no trimming or case folding.
         ' Entries without a type are skipped.
-        For Each rcislo As tKomunikacneCislo In CType(pOrganizacia.GetMemberValue(NameOf(pOrganizacia.KomunikacnyZoznam)), XPCollectionSun)
+        For Each rcislo As tKomunikacneCislo In CType(pOrganizacia.GetMemberValue(NameOf(tOrganizacia.KomunikacnyZoznam)), XPCollectionSun)
             If rcislo.TypCisla IsNot Nothing AndAlso rcislo.TypCisla.TypID = pTyp Then
                 If rcislo.Cislo = pKontakt Then
                     vrat = rcislo
@@ -482,7 +482,7 @@ Partial Public Class WebObchodVFP
 
         If vrat Is Nothing Then
             vrat = SpustitImportObjednavkaVratKontaktNovy(pKontakt, pTyp)
-            CType(pOrganizacia.GetMemberValue(NameOf(pOrganizacia.KomunikacnyZoznam)), XPCollectionSun).Add(vrat)
+            CType(pOrganizacia.GetMemberValue(NameOf(tOrganizacia.KomunikacnyZoznam)), XPCollectionSun).Add(vrat)
         End If
 
         Return vrat
