@@ -407,6 +407,8 @@ Public Enum EnumPravnySubjekt
     <ComponentModel.Description("Nezaradený")> <ObneDor.Fw.Data.DescriptionEN("Omited")> Nezaradený = 100
     ' g012d: the third kind of 012 ImportIneXml_LorvezoPok's Fyz_Osoba code (30)
     LOSP = 6
+    ' s13g021d: 021 WebObchodVFP's partner code "O" (a foreign partner)
+    <ComponentModel.Browsable(False)> Zahranicny_partner = 7
 End Enum
 
 Public Enum EnumTestovanieSpecifikaciaDodavatela

@@ -359,6 +359,8 @@ Public Class tWebObchodUdalost
         Prebehlo = 1
         Chyba = 2
         PrebehloSChybou = 3
+        ' s13g021d: the Shoptet feed export (021 WebObchodShoptet) records its run as writing the feed file
+        <System.ComponentModel.Browsable(False)> ZapisDoSuboru = 4
     End Enum
 
     Private _WebObchod As tWebObchod

@@ -922,6 +922,8 @@ Public Class tWebObchodExportovanyTag
 				''' </summary>
 				[set]
 				service
+				' s13g021d: the feed's item type for gift certificates (021 WebObchodShoptet writes it)
+				gift_certificate
 			End Enum
 
 			Public Enum eShoptetVisibility
