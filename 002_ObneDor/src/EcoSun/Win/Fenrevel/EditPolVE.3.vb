@@ -15,7 +15,7 @@ Partial Public Class EditPolVE
     Inherits EditPol
 
     Private Sub InitProperties()
-        If EditVE.PolozkyLenNaPrezeranieJalrivo(ADE, ParentDokladVE) Then
+        If EditVE.PolozkyLenNaPrezeranieSezam(ADE, ParentDokladVE) Then
             EditMod = EditMod.Prezeranie
         End If
 
@@ -252,7 +252,7 @@ Partial Public Class EditPolVE
     ''' never saves, moves to another line or opens the listed actions.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
-        If EditVE.PolozkyLenNaPrezeranieJalrivo(ADE, ParentDokladVE) Then
+        If EditVE.PolozkyLenNaPrezeranieSezam(ADE, ParentDokladVE) Then
             Select Case keyData
                 Case Keys.Return,
                 Keys.Enter,

@@ -110,12 +110,12 @@ Public Class uPanelGridPI
     ''' sorting.
     ''' </summary>
     Protected Overrides Sub OnColumnSorting(ByVal column As DevExpress.XtraGrid.Columns.GridColumn)
-        If column.FieldName = NameOf(tCommon.Popis) Then
-            Me.SetColumnSorting(column, NameOf(tCommon.Datum), NameOf(tCommon.Cislo))
-        ElseIf column.FieldName = $"{NameOf(tCommon.Typ)}.{NameOf(tTypUctovReg.Kod)}" Then
-            Me.SetColumnSorting(column, NameOf(tCommon.Cislo))
-        ElseIf column.FieldName = NameOf(tCommon.Datum) Then
-            Me.SetColumnSorting(column, NameOf(tCommon.Cislo))
+        If column.FieldName = NameOf(tDokladPI.Popis) Then
+            Me.SetColumnSorting(column, NameOf(tDokladPI.Datum), NameOf(tDokladPI.Cislo))
+        ElseIf column.FieldName = $"{NameOf(tDokladPI.Typ)}.{NameOf(tDokladTyp.Kod)}" Then
+            Me.SetColumnSorting(column, NameOf(tDokladPI.Cislo))
+        ElseIf column.FieldName = NameOf(tDokladPI.Datum) Then
+            Me.SetColumnSorting(column, NameOf(tDokladPI.Cislo))
         End If
     End Sub
 
