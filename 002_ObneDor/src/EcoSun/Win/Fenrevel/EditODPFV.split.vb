@@ -336,7 +336,7 @@ Namespace EcoSun.Win.Fenrevel
             ' Drops any earlier tracking and its hooks before a new snapshot is taken.
             UvolniSledovaniePredvolenejOrganizacie()
 
-            Dim polia = {NameOf(tOrganizacia.OrganizaciaNazov),
+            Dim polia = {NameOf(tDoklad.OrganizaciaNazov),
                          NameOf(tDoklad.FakturacnaAdresa),
                          NameOf(tDoklad.AdresaDorucenia),
                          NameOf(tDoklad.BankovyUcet),
