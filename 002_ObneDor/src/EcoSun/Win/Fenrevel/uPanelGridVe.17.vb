@@ -47,7 +47,7 @@ Partial Public Class uPanelGridVe
                         ' Only the first linked order decides whether the invoice is sent.
                         ' Invoices whose proforma did not come from the e-shop are skipped.
                         Dim faOPF As tDokladODPFV = CType(vratenka.Objednavky.Object(0).objednavka, tDokladODPFV)
-                        If CType(faOPF, tDoklad).Zdroj = eStrankaZDoklad.eshop Then
+                        If CType(faOPF, tDoklad).Zdroj = eZdrojOBJD.Eshop Then
 
                             Dim nazovSuboru As String
                             Dim tempPath = System.IO.Path.GetTempPath()

@@ -328,7 +328,7 @@ Partial Public Class uPanelGridVe
             ' With no focused row, visibility and captions keep their previous values.
             If EditDoklad Is Nothing Then Exit Sub
 
-            If CType(EditDoklad, tDokladPEVE).TypZbernehoDokladu <> eTypZbernehoDokladu.Ziadny _
+            If CType(EditDoklad, tDokladPEVE).TypZbernehoDokladu <> eTypZbernyDoklad.Doklad _
             Or EditDoklad.ZbernaFa IsNot Nothing Then
                 BarButtonUkazZberFADL.Visibility = DevExpress.XtraBars.BarItemVisibility.Always
             Else
