@@ -527,7 +527,7 @@ Partial Public Class uPanelGridVe
 
     Private Sub gs_Shown(sender As Object, e As EventArgs) Handles gs.Shown
         ' The organisation saldo grid opens with fully paid entries hidden.
-        gs.UPanelGridSaldo.VyberUhradene.UplatniCriteria(eTagAplikovatCriteria.SkryjUplne_uhradene)
+        gs.UPanelGridSaldo.VyberUhradene.UplatniCriteria(1)
     End Sub
 
     Private Sub BarButtonItemKontrolaIcDPH_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemKontrolaIcDPH.ItemClick
