@@ -39,7 +39,7 @@ Public Class GridVyberVykonoveNormy
 
         Dim lCriteria As DevExpress.Data.Filtering.CriteriaOperator = Nothing
         If Me.GridFormParam.PomocnyObjekt IsNot Nothing AndAlso TypeOf (Me.GridFormParam.PomocnyObjekt) Is ObneDor.EcoSun.Data.tKatalog Then
-            lCriteria = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?", ObneDor.EcoSun.Data.tVykonovaNorma.PropertyNames.Vyrobok), TryCast(Me.GridFormParam.PomocnyObjekt, ObneDor.EcoSun.Data.tKatalog).Oid)
+            lCriteria = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?", NameOf(ObneDor.EcoSun.Data.tVykonovaNorma.Vyrobok)), TryCast(Me.GridFormParam.PomocnyObjekt, ObneDor.EcoSun.Data.tKatalog).Oid)
         End If
         Dim lCollectionSource As New ObneDor.Fw.Data.XPServerCollectionSourceSun(lUnitOfWorkEcoSun, GetType(ObneDor.EcoSun.Data.tVykonovaNorma),
                                                                                             lCriteria, False)
