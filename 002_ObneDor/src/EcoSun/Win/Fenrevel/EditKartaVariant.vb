@@ -29,11 +29,11 @@ Public Class EditKartaVariant
         ' Kept so a swap can be undone and the unused entry deleted.
         OriginalKatalog = EditKarta.Katalog
         BTextEditKod.EditValue = EditKarta.Katalog.VariantKod
-        BindXpoTextEdit(BTextEditNazov, $"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.VariantNazov)}")
+        BindXpoTextEdit(BTextEditNazov, $"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.VariantNazov)}")
         BindXpoTextEdit(BCalcEditDoporZasoba, NameOf(EditKarta.DoporucZasoba))
         BindXpoTextEdit(BCalcEditSpodnyLimit, NameOf(EditKarta.SpodnyLimit))
-        BindXpoTextEdit(BTextEditKatalogoveCislo, $"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.KatalogoveCislo)}")
-        BindXpoTextEdit(BButtonEditEAN11, $"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.EAN)}")
+        BindXpoTextEdit(BTextEditKatalogoveCislo, $"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.KatalogoveCislo)}")
+        BindXpoTextEdit(BButtonEditEAN11, $"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.EAN)}")
         ' Capacity is bound and shown only under Kaktus.
         If AplikaciaData.SpolocneAppData.Kaktus Then
             BindXpoTextEdit(BCalcEditKapacita, NameOf(EditKarta.VariantKapacita))

@@ -414,7 +414,7 @@ Public Class ExportToXmlOrionVED
                     PridajVystupRiadok(Vystup, "item_type", "Z", 1)
                 Case eTypKarty.Polotovar
                     PridajVystupRiadok(Vystup, "item_type", "Z", 1)
-                Case eTypKarty.Vyrobok
+                Case eTypKarty.Výrobok
                     PridajVystupRiadok(Vystup, "item_type", "Z", 1)
                 Case eTypKarty.Obchodny_tovar
                     PridajVystupRiadok(Vystup, "item_type", "O", 1)

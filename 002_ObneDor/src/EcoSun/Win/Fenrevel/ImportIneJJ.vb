@@ -399,7 +399,7 @@ Public Class ImportIneJJ
                         End If
 
                         ''ak je karta neplatná, uprav názov  tym ,ze pridame Neplatná. + Rukopis
-                        If Karta.PlatnostKarty = EcoSun.Data.ePlatnostKarty.Platna Then
+                        If Karta.PlatnostKarty = EcoSun.Data.ePlatnostKarty.PlatnaKarta Then
                         Else
                             ' A card that is not valid is replaced by the "." card. The name gets
                             ' the "Neplatna." prefix, so the imported code stays visible.
@@ -716,7 +716,7 @@ Public Class ImportIneJJ
 
                     End If
                     ''ak je karta neplatná, uprav názov  tym ,ze pridame Neplatná. + Rukopis
-                    If Karta.PlatnostKarty = EcoSun.Data.ePlatnostKarty.Platna Then
+                    If Karta.PlatnostKarty = EcoSun.Data.ePlatnostKarty.PlatnaKarta Then
                     Else
                         Karta = uow.FindObject(Of EcoSun.Data.tKarta)(DevExpress.Data.Filtering.CriteriaOperator.Parse(
                                           String.Format("{0}.{1} = ? And ({2}.{3} = ?)",
@@ -962,7 +962,7 @@ Public Class ImportIneJJ
         End If
 
         ''ak je karta neplatná, uprav názov  tym ,ze pridame Neplatná. + Rukopis
-        If Karta.PlatnostKarty = EcoSun.Data.ePlatnostKarty.Platna Then
+        If Karta.PlatnostKarty = EcoSun.Data.ePlatnostKarty.PlatnaKarta Then
         Else
             Karta = uow.FindObject(Of EcoSun.Data.tKarta)(DevExpress.Data.Filtering.CriteriaOperator.Parse(
                                  String.Format("{0}.{1} = ? And ({2}.{3} = ?)",

@@ -299,7 +299,7 @@ Partial Public Class KopirovanieKarietNaSklady
                         ' Needs hlavnaKarta to be set by NastavRiadok before this call. A main
                         ' card that is neither Vyrobok nor Sada is turned into Vyrobok so that it
                         ' can own components.
-                        If hlavnaKarta.Typ <> eTypKarty.Vyrobok AndAlso Not (hlavnaKarta.Typ = eTypKarty.Sada) Then hlavnaKarta.Typ = eTypKarty.Vyrobok
+                        If hlavnaKarta.Typ <> eTypKarty.Výrobok AndAlso Not (hlavnaKarta.Typ = eTypKarty.Sada) Then hlavnaKarta.Typ = eTypKarty.Výrobok
                         novyKomponentar = Nothing
                         novyKomponentar = CType(povodnyKomponentar.Kopia(), tKomponentar)
                         novyKomponentar.Vyrobok = hlavnaKarta

@@ -590,7 +590,7 @@ Public Class ImportIneTXT_Ralvevio
                     lPolozka.SkladKarta = lKarta
                 End If
 
-                If lKarta.PlatnostKarty = ePlatnostKarty.Neplatna Then
+                If lKarta.PlatnostKarty = ePlatnostKarty.NeplatnaKarta Then
                 Else
                     lKarta = lUow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Cislo)} = ? And ({NameOf(tKarta.Sklad)}.{NameOf(tSklad.Cislo)} = ?)", ".", lSklad))
                     lPolozka.SkladKarta = lKarta
@@ -838,7 +838,7 @@ Public Class ImportIneTXT_Ralvevio
             lPolozka.SkladKarta = lKarta
         End If
 
-        If lKarta.PlatnostKarty = ePlatnostKarty.Neplatna Then
+        If lKarta.PlatnostKarty = ePlatnostKarty.NeplatnaKarta Then
         Else
             lKarta = lUow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Cislo)} = ? And ({NameOf(tKarta.Sklad)}.{NameOf(tSklad.Cislo)} = ?)", ".", lSklad))
             lPolozka.SkladKarta = lKarta
