@@ -632,7 +632,7 @@ Public Class ExportKrosOmegaFV
         ' first two instead.
         If ZakDph = "DPH" Then
             'urcenie uctovnch zauctovacich analytik + syntetik
-            If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.ZakladnaSadzba And PolKontDph.DphPlnenie IsNot Nothing Then
+            If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.Základná And PolKontDph.DphPlnenie IsNot Nothing Then
 
                 If Not PolKontDph.DphPlnenie.UcetDphZakladna Is Nothing Then
 
@@ -663,15 +663,15 @@ Public Class ExportKrosOmegaFV
                     Omegahlavicka = Omegahlavicka & oddelovac & ""
                 End If
 
-            ElseIf PolKontDph.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolKontDph.DphPlnenie IsNot Nothing Then
+            ElseIf PolKontDph.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolKontDph.DphPlnenie IsNot Nothing Then
                 Dim UcetDph As Data.tUcetAnalytika = Nothing
 
                 ' Only the first and second reduced levels map to an account. Any other level
                 ' leaves UcetDph as Nothing, and the account columns stay empty.
                 Select Case PolKontDph.DphSadzba.Uroven
-                    Case (Data.eDphUroven.Prva)
+                    Case (Data.eDphUroven.Prvá)
                         UcetDph = PolKontDph.DphPlnenie.UcetDphZnizena
-                    Case (Data.eDphUroven.Druha)
+                    Case (Data.eDphUroven.Druhá)
                         UcetDph = PolKontDph.DphPlnenie.UcetDphDruhaZnizena
                 End Select
 
@@ -782,17 +782,17 @@ Public Class ExportKrosOmegaFV
             ' InvalidCastException ends the export. DphSadzba is also read without a null check,
             ' so every tDph row reaching this builder must carry a rate.
             If DirectCast(PolKontDph.DokladFS, Data.tDokladFS).Dobropis Then
-                If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.ZakladnaSadzba Then
+                If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.Základná Then
                     ' A credit note takes the corrective label and code. A rate type with no
                     ' mapping gets the label "Opravná" and an empty code.
                     Omegahlavicka = Omegahlavicka & oddelovac & "Opravná základná DPH"
                     Omegahlavicka = Omegahlavicka & oddelovac & "2504"
                 Else
-                    If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolKontDph.DphSadzba.Uroven = Data.eDphUroven.Prva Then
+                    If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolKontDph.DphSadzba.Uroven = Data.eDphUroven.Prvá Then
                         Omegahlavicka = Omegahlavicka & oddelovac & "Opravná znížená DPH"
                         Omegahlavicka = Omegahlavicka & oddelovac & "2502"
                     Else
-                        If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolKontDph.DphSadzba.Uroven = Data.eDphUroven.Druha Then
+                        If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolKontDph.DphSadzba.Uroven = Data.eDphUroven.Druhá Then
                             Omegahlavicka = Omegahlavicka & oddelovac & "Opravná znížená DPH 2"
                             Omegahlavicka = Omegahlavicka & oddelovac & "2502a"
                         Else
@@ -802,15 +802,15 @@ Public Class ExportKrosOmegaFV
                     End If
                 End If
             Else
-                If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.ZakladnaSadzba Then
+                If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.Základná Then
                     Omegahlavicka = Omegahlavicka & oddelovac & "Základná sadzba DPH - DPH"
                     Omegahlavicka = Omegahlavicka & oddelovac & "04"
                 Else
-                    If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolKontDph.DphSadzba.Uroven = Data.eDphUroven.Prva Then
+                    If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolKontDph.DphSadzba.Uroven = Data.eDphUroven.Prvá Then
                         Omegahlavicka = Omegahlavicka & oddelovac & "Znížená sadzba DPH - DPH"
                         Omegahlavicka = Omegahlavicka & oddelovac & "02"
                     Else
-                        If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolKontDph.DphSadzba.Uroven = Data.eDphUroven.Druha Then
+                        If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolKontDph.DphSadzba.Uroven = Data.eDphUroven.Druhá Then
                             Omegahlavicka = Omegahlavicka & oddelovac & "Znížená sadzba DPH 2 - DPH"
                             Omegahlavicka = Omegahlavicka & oddelovac & "02a"
                         Else
@@ -822,15 +822,15 @@ Public Class ExportKrosOmegaFV
             End If
         Else
             ' Base rows use the same labels for credit notes and invoices.
-            If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.ZakladnaSadzba Then
+            If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.Základná Then
                 Omegahlavicka = Omegahlavicka & oddelovac & "Tržby základ základná"
                 Omegahlavicka = Omegahlavicka & oddelovac & "03"
             Else
-                If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolKontDph.DphSadzba.Uroven = Data.eDphUroven.Prva Then
+                If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolKontDph.DphSadzba.Uroven = Data.eDphUroven.Prvá Then
                     Omegahlavicka = Omegahlavicka & oddelovac & "Tržby základ znížená"
                     Omegahlavicka = Omegahlavicka & oddelovac & "01"
                 Else
-                    If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolKontDph.DphSadzba.Uroven = Data.eDphUroven.Druha Then
+                    If PolKontDph.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolKontDph.DphSadzba.Uroven = Data.eDphUroven.Druhá Then
                         Omegahlavicka = Omegahlavicka & oddelovac & "Tržby základ znížená 2"
                         Omegahlavicka = Omegahlavicka & oddelovac & "01a"
                     Else
@@ -874,7 +874,7 @@ Public Class ExportKrosOmegaFV
 
         ' A natural person always gets "D2", even on a credit note. Otherwise a credit note gets
         ' "C1" and an invoice gets "A1".
-        If DirectCast(PolKontDph.DokladFS, Data.tDokladFS).Organizacia.PravnySubjekt = Data.EnumPravnySubjekt.FyzickaOsoba Then
+        If DirectCast(PolKontDph.DokladFS, Data.tDokladFS).Organizacia.PravnySubjekt = Data.EnumPravnySubjekt.Fyzický Then
             'nedefinovane
             Omegahlavicka = Omegahlavicka & oddelovac & "D2"
             'nedefinovane
@@ -962,13 +962,13 @@ Public Class ExportKrosOmegaFV
             ' basic nor reduced get "OA2".
             If PolKontFS.DphSadzba IsNot Nothing Then
                 If PolKontFS.DokladFS.Dobropis Then
-                    If PolKontFS.DphSadzba.TypDph = Data.eDphTyp.ZakladnaSadzba Then
+                    If PolKontFS.DphSadzba.TypDph = Data.eDphTyp.Základná Then
                         omegahlavicka = omegahlavicka & oddelovac & "2403"
                     Else
-                        If PolKontFS.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolKontFS.DphSadzba.Uroven = Data.eDphUroven.Prva Then
+                        If PolKontFS.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolKontFS.DphSadzba.Uroven = Data.eDphUroven.Prvá Then
                             omegahlavicka = omegahlavicka & oddelovac & "2401"
                         Else
-                            If PolKontFS.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolKontFS.DphSadzba.Uroven = Data.eDphUroven.Druha Then
+                            If PolKontFS.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolKontFS.DphSadzba.Uroven = Data.eDphUroven.Druhá Then
                                 omegahlavicka = omegahlavicka & oddelovac & "2401a"
                             Else
                                 omegahlavicka = omegahlavicka & oddelovac & "OA2"
@@ -976,13 +976,13 @@ Public Class ExportKrosOmegaFV
                         End If
                     End If
                 Else
-                    If PolKontFS.DphSadzba.TypDph = Data.eDphTyp.ZakladnaSadzba Then
+                    If PolKontFS.DphSadzba.TypDph = Data.eDphTyp.Základná Then
                         omegahlavicka = omegahlavicka & oddelovac & "03"
                     Else
-                        If PolKontFS.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolKontFS.DphSadzba.Uroven = Data.eDphUroven.Prva Then
+                        If PolKontFS.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolKontFS.DphSadzba.Uroven = Data.eDphUroven.Prvá Then
                             omegahlavicka = omegahlavicka & oddelovac & "01"
                         Else
-                            If PolKontFS.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolKontFS.DphSadzba.Uroven = Data.eDphUroven.Druha Then
+                            If PolKontFS.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolKontFS.DphSadzba.Uroven = Data.eDphUroven.Druhá Then
                                 omegahlavicka = omegahlavicka & oddelovac & "01a"
                             Else
                                 omegahlavicka = omegahlavicka & oddelovac & "OA2"
@@ -1029,7 +1029,7 @@ Public Class ExportKrosOmegaFV
 
         ' Codes 215 and 217 get "X". Code 216 goes through the tariff classification like ordinary
         ' documents.
-        If PolKontFS.DokladFS.Organizacia.PravnySubjekt = Data.EnumPravnySubjekt.FyzickaOsoba Then
+        If PolKontFS.DokladFS.Organizacia.PravnySubjekt = Data.EnumPravnySubjekt.Fyzický Then
             'nedefinovane
             omegahlavicka = omegahlavicka & oddelovac & "D2"
         Else
@@ -1502,14 +1502,14 @@ Public Class ExportKrosOmegaFV
                     ' "V" stands for the basic rate and "N" for the first reduced level. "Y" is
                     ' given for any rate at the second level, whatever its type. "0" is a zero
                     ' percentage, and "X" covers anything else or a missing rate.
-                    Omegahlavicka = Omegahlavicka & oddelovac & If(PolozkaFS.DphSadzba IsNot Nothing, If(PolozkaFS.DphSadzba IsNot Nothing, If(PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.ZakladnaSadzba, "V", If(PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Prva, "N", If(PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Druha, "Y", If(PolozkaFS.DphSadzba.Percento = 0, "0", "X")))), "X"), "X")
+                    Omegahlavicka = Omegahlavicka & oddelovac & If(PolozkaFS.DphSadzba IsNot Nothing, If(PolozkaFS.DphSadzba IsNot Nothing, If(PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.Základná, "V", If(PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Prvá, "N", If(PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Druhá, "Y", If(PolozkaFS.DphSadzba.Percento = 0, "0", "X")))), "X"), "X")
                 End If
             End If
         Else
             If PolozkaFS.DokladFS.Typ.TypPohybu.Kod = 215 Then
                 Omegahlavicka = Omegahlavicka & oddelovac & "0"
             Else
-                Omegahlavicka = Omegahlavicka & oddelovac & If(PolozkaFS.DphSadzba IsNot Nothing, If(PolozkaFS.DphSadzba IsNot Nothing, If(PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.ZakladnaSadzba, "V", If(PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Prva, "N", If(PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Druha, "Y", If(PolozkaFS.DphSadzba.Percento = 0, "0", "X")))), "X"), "X")
+                Omegahlavicka = Omegahlavicka & oddelovac & If(PolozkaFS.DphSadzba IsNot Nothing, If(PolozkaFS.DphSadzba IsNot Nothing, If(PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.Základná, "V", If(PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Prvá, "N", If(PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Druhá, "Y", If(PolozkaFS.DphSadzba.Percento = 0, "0", "X")))), "X"), "X")
             End If
 
 
@@ -1604,13 +1604,13 @@ Public Class ExportKrosOmegaFV
                         ' movement code 215, 216 or 217 skips this branch. Any other credit-note
                         ' item must have a rate, unlike the non-credit branch, which writes "XX"
                         ' for a missing one.
-                        If PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.ZakladnaSadzba Then
+                        If PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.Základná Then
                             omegahlavicka = omegahlavicka & oddelovac & "2403"
                         Else
-                            If PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Prva Then
+                            If PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Prvá Then
                                 omegahlavicka = omegahlavicka & oddelovac & "2401"
                             Else
-                                If PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Druha Then
+                                If PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Druhá Then
                                     omegahlavicka = omegahlavicka & oddelovac & "2401a"
                                 Else
                                     ' A credit note at the special rate gets "OC1" only when the
@@ -1639,13 +1639,13 @@ Public Class ExportKrosOmegaFV
                         If PolozkaFS.DphSadzba Is Nothing Then
                             omegahlavicka = omegahlavicka & oddelovac & "XX"
                         Else
-                            If PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.ZakladnaSadzba Then
+                            If PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.Základná Then
                                 omegahlavicka = omegahlavicka & oddelovac & "03"
                             Else
-                                If PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Prva Then
+                                If PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Prvá Then
                                     omegahlavicka = omegahlavicka & oddelovac & "01"
                                 Else
-                                    If PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.ZnizenaSadzba And PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Druha Then
+                                    If PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.Znížená And PolozkaFS.DphSadzba.Uroven = Data.eDphUroven.Druhá Then
                                         omegahlavicka = omegahlavicka & oddelovac & "01a"
                                     Else
                                         If PolozkaFS.DphSadzba.TypDph = Data.eDphTyp.OsobitnaSadzba Then
@@ -1718,7 +1718,7 @@ Public Class ExportKrosOmegaFV
 
         ' The same classification as in the EUD item row, but with no check for a missing
         ' fulfilment.
-        If PolozkaFS.DokladFS.Organizacia.PravnySubjekt = Data.EnumPravnySubjekt.FyzickaOsoba Then
+        If PolozkaFS.DokladFS.Organizacia.PravnySubjekt = Data.EnumPravnySubjekt.Fyzický Then
             'nedefinovane
             omegahlavicka = omegahlavicka & oddelovac & "D2"
 
@@ -1851,7 +1851,7 @@ Public Class ExportKrosOmegaFV
         Omegahlavicka = Omegahlavicka & oddelovac & "F"
 
         'kod firmy
-        If Faktura.Organizacia.ICDPH.IsEmpty Or Faktura.Organizacia.PravnySubjekt = Data.EnumPravnySubjekt.FyzickaOsoba Then
+        If Faktura.Organizacia.ICDPH.IsEmpty Or Faktura.Organizacia.PravnySubjekt = Data.EnumPravnySubjekt.Fyzický Then
             'icdph
             Omegahlavicka = Omegahlavicka & oddelovac & "F"
         Else
@@ -1956,7 +1956,7 @@ Public Class ExportKrosOmegaFV
         Omegahlavicka = Omegahlavicka & oddelovac & "0"
 
         'intracom
-        If Faktura.Organizacia.PravnySubjekt = Data.EnumPravnySubjekt.FyzickaOsoba Then
+        If Faktura.Organizacia.PravnySubjekt = Data.EnumPravnySubjekt.Fyzický Then
             'kod dph
             Omegahlavicka = Omegahlavicka & oddelovac & "T"
 

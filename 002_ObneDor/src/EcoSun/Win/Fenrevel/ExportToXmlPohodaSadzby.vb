@@ -521,7 +521,7 @@ Namespace EcoSun.Win.Fenrevel
                         Case "VT03", "VT04"
                             ' For "VT03"/"VT04", a partner that is a natural person always gets
                             ' D2, whatever the VAT amount or credit-note flag.
-                            If riadokDetail.Organizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+                            If riadokDetail.Organizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_classificationKVDPH", "_inv_classificationKVDPH", indexPolozky, indexSadzby, "_typ_ids", "D2")
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, indexSadzby, "_inv_PDP", "false")
                             Else

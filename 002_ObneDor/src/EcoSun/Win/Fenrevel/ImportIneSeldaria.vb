@@ -310,7 +310,7 @@ Public Class ImportIneSeldaria
                 lOrg.Nazov = partnerInfo("CompanyName").InnerText
                 VytvorOrganizaciu(lOrg, partnerInfo)
             Else
-                If lOrg.ICDPH Is Nothing = False Then lOrg.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba
+                If lOrg.ICDPH Is Nothing = False Then lOrg.PravnySubjekt = EnumPravnySubjekt.Fyzický
             End If
             '   priradím organizáciu
             lDokladVe.Organizacia = lOrg
@@ -357,7 +357,7 @@ Public Class ImportIneSeldaria
 
     Private Sub VytvorOrganizaciu(ByVal ChOrganizacia As tOrganizacia, ByVal partnerTyp As XmlNode)
         ChOrganizacia.SkratenyNazov = partnerTyp("CompanyName").InnerText
-        If ChOrganizacia.ICDPH Is Nothing = False Then ChOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba
+        If ChOrganizacia.ICDPH Is Nothing = False Then ChOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický
         ChOrganizacia.TypPartnera = EnumTypPartnera.Dodavatel
         Dim lNode As XmlNode = partnerTyp("AdressInfo")
         If Not lNode Is Nothing Then

@@ -487,7 +487,7 @@ Partial Public Class ImportIneTxtKrosOmega
             ' A partner without ICO is created as a natural person, and one with ICO as a legal
             ' entity.
             If Organizacia.ICO.IsEmpty Then
-                Organizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba
+                Organizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický
             Else
                 Organizacia.PravnySubjekt = EnumPravnySubjekt.PravnickaOsoba
             End If

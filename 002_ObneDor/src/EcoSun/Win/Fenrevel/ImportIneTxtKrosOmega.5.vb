@@ -81,7 +81,7 @@ Partial Public Class ImportIneTxtKrosOmega
             organizacia.TypPartnera = EnumTypPartnera.Obe
             ' Without ICO the new supplier is a natural person.
             If (organizacia.ICO.IsEmpty) Then
-                organizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba
+                organizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický
             Else
                 organizacia.PravnySubjekt = EnumPravnySubjekt.PravnickaOsoba
 

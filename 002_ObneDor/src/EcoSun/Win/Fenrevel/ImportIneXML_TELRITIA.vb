@@ -892,7 +892,7 @@ Public Class ImportIneXML_TELRITIA
         ' a legal entity.
         If CType(Uow, UnitOfWorkSun).AplikaciaData.SpolocneAppData.Kaktus = True Then
 
-            If vraty.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+            If vraty.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
                 vraty.PravnySubjekt = EnumPravnySubjekt.PravnickaOsoba
             End If
         End If

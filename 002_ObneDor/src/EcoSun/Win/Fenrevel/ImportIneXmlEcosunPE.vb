@@ -1029,12 +1029,12 @@ Public Class ImportIneXmlEcosunPE
         If CType(pHlavicka, tDoklad).ZakladZakladna <> pDoklad.ZakladZakladna Or
            CType(pHlavicka, tDoklad).DphZakladna <> pDoklad.DphZakladna Or
            CType(pHlavicka, tDoklad).CelkomZakladna <> pDoklad.CelkomZakladna Then
-            korekciaDph = VytvorKorekciuDph(pHlavicka, uow, pDoklad, Data.eDphTyp.Zakladna)
+            korekciaDph = VytvorKorekciuDph(pHlavicka, uow, pDoklad, Data.eDphTyp.Základná)
         End If
         If CType(pHlavicka, tDoklad).ZakladZnizena <> pDoklad.ZakladZnizena Or
            CType(pHlavicka, tDoklad).DphZnizena <> pDoklad.DphZnizena Or
            CType(pHlavicka, tDoklad).CelkomZnizena <> pDoklad.CelkomZnizena Then
-            korekciaDph = VytvorKorekciuDph(pHlavicka, uow, pDoklad, Data.eDphTyp.Znizena)
+            korekciaDph = VytvorKorekciuDph(pHlavicka, uow, pDoklad, Data.eDphTyp.Znížená)
         End If
         If CType(pHlavicka, tDoklad).ZakladNulova <> pDoklad.ZakladNulova Then
             korekciaDph = VytvorKorekciuDph(pHlavicka, uow, pDoklad, Data.eDphTyp.Nulova)
@@ -1065,18 +1065,18 @@ Public Class ImportIneXmlEcosunPE
             dph.DphVykaz = 0
             dph.CelkomVykaz = 0
             With dph
-                .Zaklad = If(typ = Data.eDphTyp.Zakladna, CType(pHlavicka, tDoklad).ZakladZakladna - pDoklad.ZakladZakladna,
-                             If(typ = Data.eDphTyp.Znizena, CType(pHlavicka, tDoklad).ZakladZnizena - pDoklad.ZakladZnizena,
+                .Zaklad = If(typ = Data.eDphTyp.Základná, CType(pHlavicka, tDoklad).ZakladZakladna - pDoklad.ZakladZakladna,
+                             If(typ = Data.eDphTyp.Znížená, CType(pHlavicka, tDoklad).ZakladZnizena - pDoklad.ZakladZnizena,
                                 CType(pHlavicka, tDoklad).ZakladNulova - pDoklad.ZakladNulova))
             End With
             With dph
-                .Dph = If(typ = Data.eDphTyp.Zakladna, CType(pHlavicka, tDoklad).DphZakladna - pDoklad.DphZakladna,
-                                                If(typ = Data.eDphTyp.Znizena, CType(pHlavicka, tDoklad).DphZnizena - pDoklad.DphZnizena,
+                .Dph = If(typ = Data.eDphTyp.Základná, CType(pHlavicka, tDoklad).DphZakladna - pDoklad.DphZakladna,
+                                                If(typ = Data.eDphTyp.Znížená, CType(pHlavicka, tDoklad).DphZnizena - pDoklad.DphZnizena,
                                                   0))
             End With
             With dph
-                .Celkom = If(typ = Data.eDphTyp.Zakladna, CType(pHlavicka, tDoklad).CelkomZakladna - pDoklad.CelkomZakladna,
-                                                If(typ = Data.eDphTyp.Znizena, CType(pHlavicka, tDoklad).CelkomZnizena - pDoklad.CelkomZnizena,
+                .Celkom = If(typ = Data.eDphTyp.Základná, CType(pHlavicka, tDoklad).CelkomZakladna - pDoklad.CelkomZakladna,
+                                                If(typ = Data.eDphTyp.Znížená, CType(pHlavicka, tDoklad).CelkomZnizena - pDoklad.CelkomZnizena,
                                                   CType(pHlavicka, tDoklad).ZakladNulova - pDoklad.ZakladNulova))
             End With
             dph.CharakterPolozky = Data.eCharakterPolozkyDph.KorekciaZakladov

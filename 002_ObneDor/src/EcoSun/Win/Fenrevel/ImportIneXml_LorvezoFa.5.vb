@@ -54,7 +54,7 @@ Partial Public Class ImportIneXml_LorvezoFa
             ' Codes 10, 20 and 30 map to legal-entity kinds; a missing or other code gives 100.
             If listDataPackDoklad0("Fyz_Osoba") IsNot Nothing Then
                 If listDataPackDoklad0("Fyz_Osoba").InnerText = "10" Then
-                    nov.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba
+                    nov.PravnySubjekt = EnumPravnySubjekt.Fyzický
                 ElseIf listDataPackDoklad0("Fyz_Osoba").InnerText = "20" Then
                     nov.PravnySubjekt = 1
                 ElseIf listDataPackDoklad0("Fyz_Osoba").InnerText = "30" Then

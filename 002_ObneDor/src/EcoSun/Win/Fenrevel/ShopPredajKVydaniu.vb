@@ -64,7 +64,7 @@ Partial Public Class ShopPredajKVydaniu
             For Each Platba As tPlatba In Paragon.Platby
                 If Platba.Platidlo IsNot Nothing Then
                     Select Case Platba.Platidlo.DruhPlatidla
-                        Case eDruhPlatidla.Karta, eDruhPlatidla.Poukazka, eDruhPlatidla.Kupon, eDruhPlatidla.Gastro
+                        Case eDruhPlatidla.PlatobnaKarta, eDruhPlatidla.Poukazka, eDruhPlatidla.Kupon, eDruhPlatidla.GastroListok
                             Vysledok += Platba.Ciastka
                     End Select
                 End If
@@ -80,7 +80,7 @@ Partial Public Class ShopPredajKVydaniu
 
             For Each Platba As tPlatba In Paragon.Platby
                 If Platba.Platidlo IsNot Nothing Then
-                    If Platba.Platidlo.DruhPlatidla = eDruhPlatidla.Karta Then
+                    If Platba.Platidlo.DruhPlatidla = eDruhPlatidla.PlatobnaKarta Then
                         Pocet += 1
                     End If
                 End If
@@ -205,10 +205,10 @@ Partial Public Class ShopPredajKVydaniu
 
                 Select Case Fx
                     Case 1
-                        BezhotovostPridat(eDruhPlatidla.Karta, Suma)
+                        BezhotovostPridat(eDruhPlatidla.PlatobnaKarta, Suma)
 
                     Case 2
-                        BezhotovostPridat(eDruhPlatidla.Gastro, Suma)
+                        BezhotovostPridat(eDruhPlatidla.GastroListok, Suma)
 
                     Case 3
                         BezhotovostPridat(eDruhPlatidla.Poukazka, Suma)
@@ -272,14 +272,14 @@ Partial Public Class ShopPredajKVydaniu
 
         ' Gastro, coupon and voucher tenders are refused unless Obvofen is set.
         If Not ADE.SpolocneAppDataEcoSun.Obvofen Then
-            If Druh = eDruhPlatidla.Gastro Or Druh = eDruhPlatidla.Kupon Or Druh = eDruhPlatidla.Poukazka Then
+            If Druh = eDruhPlatidla.GastroListok Or Druh = eDruhPlatidla.Kupon Or Druh = eDruhPlatidla.Poukazka Then
                 Info.Vystraha("Tento druh platidla nie je povolený!")
                 Exit Sub
             End If
         End If
 
         ' musí byť zadané číslo terminálu viď číselník-fišk.pokl-nastavenia-terminálové číslo
-        If Druh = eDruhPlatidla.Karta Then
+        If Druh = eDruhPlatidla.PlatobnaKarta Then
             If Fiscal.FiskalPokladna.TerminalCislo.IsEmpty() Then
                 Info.Vystraha("V číselníkoch, vo fiškálnej pokladni nie je zadané číslo platobného terminálu, platba kartou nie je povolená!" & vbCrLf _
                               & " Modul SHOP -> V ľavom menu ""Číselníky"" -> Fiškálne pokladne -> Vyplniť kolónku číslo terminálu (zvyčajne ""1"")" & vbCrLf _
@@ -337,10 +337,10 @@ Partial Public Class ShopPredajKVydaniu
         End If
         If Platba.Platidlo IsNot Nothing Then
             Select Case Platba.Platidlo.DruhPlatidla
-                Case eDruhPlatidla.Karta
+                Case eDruhPlatidla.PlatobnaKarta
                     Nazov = "kartou"
 
-                Case eDruhPlatidla.Gastro
+                Case eDruhPlatidla.GastroListok
                     Nazov = "gastro lístkom"
 
                 Case eDruhPlatidla.Poukazka
@@ -655,11 +655,11 @@ Partial Public Class ShopPredajKVydaniu
     End Sub
 
     Private Sub cmdPlatobnaKarta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPlatobnaKarta.Click
-        Me.BezhotovostPridat(eDruhPlatidla.Karta, bSpinEditBezhotovost.EditValue)
+        Me.BezhotovostPridat(eDruhPlatidla.PlatobnaKarta, bSpinEditBezhotovost.EditValue)
     End Sub
 
     Private Sub cmdGastroListok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGastroListok.Click
-        Me.BezhotovostPridat(eDruhPlatidla.Gastro, bSpinEditBezhotovost.EditValue)
+        Me.BezhotovostPridat(eDruhPlatidla.GastroListok, bSpinEditBezhotovost.EditValue)
     End Sub
 
     Private Sub cmdPoukazka_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPoukazka.Click
@@ -760,7 +760,7 @@ Partial Public Class ShopPredajKVydaniu
         ' ones.
         For Each Platba As tPlatba In Me.Paragon.Platby
             If Platba.Platidlo IsNot Nothing Then
-                If Platba.Platidlo.DruhPlatidla = eDruhPlatidla.Karta Then
+                If Platba.Platidlo.DruhPlatidla = eDruhPlatidla.PlatobnaKarta Then
                     Zaplatil = String.Empty
                     ZaplatilOpis = String.Empty
 

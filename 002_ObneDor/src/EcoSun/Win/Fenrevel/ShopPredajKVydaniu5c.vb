@@ -88,7 +88,7 @@ Public Class ShopPredajKVydaniu5c
         Get
             Dim Pocet As Integer
             For Each Platba As Data.tPlatba In Paragon.Platby
-                If Platba.Platidlo IsNot Nothing AndAlso Platba.Platidlo.DruhPlatidla = Data.eDruhPlatidla.Karta Then Pocet += 1
+                If Platba.Platidlo IsNot Nothing AndAlso Platba.Platidlo.DruhPlatidla = Data.eDruhPlatidla.PlatobnaKarta Then Pocet += 1
             Next
             Return Pocet
         End Get
@@ -299,7 +299,7 @@ Public Class ShopPredajKVydaniu5c
 
         ' A card payment needs a loaded fiscal cash register with a terminal number. Without one
         ' the payment is refused before any row is created.
-        If pDruhPlatidla = eDruhPlatidla.Karta Then
+        If pDruhPlatidla = eDruhPlatidla.PlatobnaKarta Then
             If Fiscal.FiskalPokladna Is Nothing Then
                 Info.Vystraha("Nie načítaná fiškálna pokladňa. Uložte doklad, a zatvorte ho a zatvorte okno ""Predaj cez pokladňu"" a otvorte okno a bloček nanovo.")
                 Exit Sub
@@ -391,7 +391,7 @@ Public Class ShopPredajKVydaniu5c
                         Else
                             PlatbaPridatFiscal = Fiscal.ParagonPlatidlaPridatVydavok(pCiastka)
                         End If
-                    Case eDruhPlatidla.Karta : PlatbaPridatFiscal = Fiscal.ParagonPlatidlaPridatKarta(pCiastka)
+                    Case eDruhPlatidla.PlatobnaKarta : PlatbaPridatFiscal = Fiscal.ParagonPlatidlaPridatKarta(pCiastka)
                     Case eDruhPlatidla.GastroListok : PlatbaPridatFiscal = Fiscal.ParagonPlatidlaPridatGastroListok(pCiastka)
                     Case eDruhPlatidla.Poukazka : PlatbaPridatFiscal = Fiscal.ParagonPlatidlaPridatPoukazka(pCiastka)
                     Case eDruhPlatidla.Kupon : PlatbaPridatFiscal = Fiscal.ParagonPlatidlaPridatKupon(pCiastka)
@@ -409,7 +409,7 @@ Public Class ShopPredajKVydaniu5c
                         Else
                             PlatbaPridatFiscal = Fiscal.ParagonUhradaFaMultiPlatidlaPridatVydavok(pCiastka)
                         End If
-                    Case eDruhPlatidla.Karta : PlatbaPridatFiscal = Fiscal.ParagonUhradaFaMultiPlatidlaPridatKarta(pCiastka)
+                    Case eDruhPlatidla.PlatobnaKarta : PlatbaPridatFiscal = Fiscal.ParagonUhradaFaMultiPlatidlaPridatKarta(pCiastka)
                     Case eDruhPlatidla.GastroListok : PlatbaPridatFiscal = Fiscal.ParagonUhradaFaMultiPlatidlaPridatGastroListok(pCiastka)
                     Case eDruhPlatidla.Poukazka : PlatbaPridatFiscal = Fiscal.ParagonUhradaFaMultiPlatidlaPridatPoukazka(pCiastka)
                     Case eDruhPlatidla.Kupon : PlatbaPridatFiscal = Fiscal.ParagonUhradaFaMultiPlatidlaPridatKupon(pCiastka)
@@ -431,7 +431,7 @@ Public Class ShopPredajKVydaniu5c
             If Platba.Platidlo IsNot Nothing Then
                 Select Case Platba.Platidlo.DruhPlatidla
                     Case eDruhPlatidla.Hotovost : PlatbaNazov = "hotovosťou"
-                    Case eDruhPlatidla.Karta : PlatbaNazov = "kartou"
+                    Case eDruhPlatidla.PlatobnaKarta : PlatbaNazov = "kartou"
                     Case eDruhPlatidla.GastroListok : PlatbaNazov = "gastro lístkom"
                     Case eDruhPlatidla.Poukazka : PlatbaNazov = "poukážkou"
                     Case eDruhPlatidla.Kupon : PlatbaNazov = "kupónom"
@@ -732,7 +732,7 @@ Public Class ShopPredajKVydaniu5c
         If ADE.AktualnyUzivatel.Pristup("SHOP_PlatidloKarta") <> ePristup.Povoleny Then
             Info.Zakaz("Nemáte oprávnenie pre použitie platidla typu platobná karta!")
         Else
-            PlatbaPridat(eDruhPlatidla.Karta, Data.tPlatba.eDruhPlatby.Prijem, CDec(bSpinEditPlatba.EditValue))
+            PlatbaPridat(eDruhPlatidla.PlatobnaKarta, Data.tPlatba.eDruhPlatby.Prijem, CDec(bSpinEditPlatba.EditValue))
         End If
     End Sub
 
@@ -839,7 +839,7 @@ Public Class ShopPredajKVydaniu5c
             Terminal.TlacovyBufferReset()
 
             For Each platba As Data.tPlatba In Paragon.Platby
-                If platba.Platidlo IsNot Nothing AndAlso platba.Platidlo.DruhPlatidla = eDruhPlatidla.Karta Then
+                If platba.Platidlo IsNot Nothing AndAlso platba.Platidlo.DruhPlatidla = eDruhPlatidla.PlatobnaKarta Then
                     MenoNaDisplej = String.Empty
                     PanNaDisplej = String.Empty
 
@@ -892,7 +892,7 @@ Public Class ShopPredajKVydaniu5c
                 ' removed, including ones the terminal accepted earlier in this loop.
                 For i = Paragon.Platby.Count - 1 To 0 Step -1
                     Dim platba = CType(Paragon.Platby(i), Data.tPlatba)
-                    If platba.Platidlo IsNot Nothing AndAlso platba.Platidlo.DruhPlatidla = eDruhPlatidla.Karta Then
+                    If platba.Platidlo IsNot Nothing AndAlso platba.Platidlo.DruhPlatidla = eDruhPlatidla.PlatobnaKarta Then
                         PlatbaVymazatCoreARefresh(platba)
                     End If
                 Next

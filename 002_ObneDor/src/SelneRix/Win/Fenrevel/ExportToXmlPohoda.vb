@@ -806,7 +806,7 @@ Public Class ExportToXmlPohoda
                             lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "none")
                             '<inv:payVAT>false</inv:payVAT>
                             ' <inv:rateVAT>none</inv:rateVAT> <!-- Nezakladna sadzba -->
-                        Case ObneDor.EcoSun.Data.eDphTyp.Znizena
+                        Case ObneDor.EcoSun.Data.eDphTyp.Znížená
                             If polozkaFa.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.DruhaZnizena Then
                                 lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, polozkaFa.DphSadzba.Percento.ToString("00"))
                                 lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "third")
@@ -816,7 +816,7 @@ Public Class ExportToXmlPohoda
                                 lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, polozkaFa.DphSadzba.Percento.ToString("00"))
                                 lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "low")
                             End If
-                        Case ObneDor.EcoSun.Data.eDphTyp.Zakladna
+                        Case ObneDor.EcoSun.Data.eDphTyp.Základná
                             lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, polozkaFa.DphSadzba.Percento.ToString("00"))
                             lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "high")
                             '<inv:percentVAT>25.00</inv:percentVAT> <!-- zakladna sadzba -->
@@ -841,7 +841,7 @@ Public Class ExportToXmlPohoda
                                 lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "none")
                                 '<inv:payVAT>false</inv:payVAT>
                                 ' <inv:rateVAT>none</inv:rateVAT> <!-- Nezakladna sadzba -->
-                            Case ObneDor.EcoSun.Data.eDphTyp.Znizena
+                            Case ObneDor.EcoSun.Data.eDphTyp.Znížená
                                 If polozkaFa.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.DruhaZnizena Then
                                     lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, polozkaFa.DphSadzba.Percento.ToString("00"))
                                     lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "third")
@@ -851,7 +851,7 @@ Public Class ExportToXmlPohoda
                                     lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, polozkaFa.DphSadzba.Percento.ToString("00"))
                                     lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "low")
                                 End If
-                            Case ObneDor.EcoSun.Data.eDphTyp.Zakladna
+                            Case ObneDor.EcoSun.Data.eDphTyp.Základná
                                 lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, polozkaFa.DphSadzba.Percento.ToString("00"))
                                 lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "high")
                                 '<inv:percentVAT>25.00</inv:percentVAT> <!-- zakladna sadzba -->
@@ -1721,7 +1721,7 @@ Public Class ExportToXmlPohoda
                         Case ObneDor.EcoSun.Data.eDphTyp.Neistotne
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", "0")
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "none")
-                        Case ObneDor.EcoSun.Data.eDphTyp.Znizena
+                        Case ObneDor.EcoSun.Data.eDphTyp.Znížená
                             If polozka.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.DruhaZnizena Then
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", polozka.DphSadzba.Percento.ToString("00"))
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "third")
@@ -1729,7 +1729,7 @@ Public Class ExportToXmlPohoda
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", polozka.DphSadzba.Percento.ToString("00"))
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "low")
                             End If
-                        Case ObneDor.EcoSun.Data.eDphTyp.Zakladna
+                        Case ObneDor.EcoSun.Data.eDphTyp.Základná
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", polozka.DphSadzba.Percento.ToString("00"))
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "high")
                     End Select
@@ -1747,7 +1747,7 @@ Public Class ExportToXmlPohoda
                             Case ObneDor.EcoSun.Data.eDphTyp.Neistotne
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", "0")
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "none")
-                            Case ObneDor.EcoSun.Data.eDphTyp.Znizena
+                            Case ObneDor.EcoSun.Data.eDphTyp.Znížená
                                 If polozka.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.DruhaZnizena Then
                                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", polozka.DphSadzba.Percento.ToString("00"))
                                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "third")
@@ -1755,7 +1755,7 @@ Public Class ExportToXmlPohoda
                                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", polozka.DphSadzba.Percento.ToString("00"))
                                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "low")
                                 End If
-                            Case ObneDor.EcoSun.Data.eDphTyp.Zakladna
+                            Case ObneDor.EcoSun.Data.eDphTyp.Základná
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", polozka.DphSadzba.Percento.ToString("00"))
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "high")
                         End Select
