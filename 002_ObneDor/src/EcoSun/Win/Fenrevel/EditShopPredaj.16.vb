@@ -260,7 +260,7 @@ Namespace EcoSun.Win.Fenrevel
             lSaldoPol.Datum = pDatum
             lSaldoPol.CisloDokladu = Convert.ToInt64(pCisloDokladu)
             lSaldoPol.UctovaneInde = True
-            lSaldoPol.FormaUhrady = eFormaUhrady.Hotovost
+            lSaldoPol.FormaUhrady = eFormaUhrady.HOT
             lSaldoPol.DruhPlatidla = eDruhPlatidla.Nezadane
 
             ' Each ledger item fills only the side that matches its type.

@@ -124,7 +124,7 @@ Public Class ExportToXmlOrionVEF
 
             ' Only cash maps to "10"; transfer and every other payment form fall to "42".
             Select Case FAkturka.FormaUhrady
-                Case eFormaUhrady.Hotovost
+                Case eFormaUhrady.HOT
                     PridajVystupRiadok(lXml, "payment_means", "10", 1)
                 Case eFormaUhrady.Prevod
                     PridajVystupRiadok(lXml, "payment_means", "42", 1)

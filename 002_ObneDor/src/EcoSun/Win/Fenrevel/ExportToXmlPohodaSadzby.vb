@@ -419,7 +419,7 @@ Namespace EcoSun.Win.Fenrevel
                 Case eFormaUhrady.Prevod
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "draft")
 
-                Case eFormaUhrady.Hotovost
+                Case eFormaUhrady.HOT
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "cash")
 
                 Case eFormaUhrady.Dobierkou

@@ -478,7 +478,7 @@ Partial Public Class ImportIneXml_LorvezoFa
         uhr.Tabulka = pokdok.GetType().ToString()
         uhr.Typ = eSaldoPolTyp.Uhrada
         uhr.Uhrada = pokdok.Prijem
-        uhr.FormaUhrady = eFormaUhrady.Hotovost
+        uhr.FormaUhrady = eFormaUhrady.HOT
 
         Return uhr
 

@@ -183,7 +183,7 @@ Partial Public Class ImportIneXml_LorvezoFa
             Case "P"
                 FormaUhrady = eFormaUhrady.Prevodom
             Case "B"
-                FormaUhrady = eFormaUhrady.Hotovost
+                FormaUhrady = eFormaUhrady.HOT
             Case Else
                 FormaUhrady = eFormaUhrady.ZUcXMLFile
         End Select

@@ -736,7 +736,7 @@ Public Class ImportIneXstationWelvaTor
             Dim lDoklPok As tPokladnicnyDoklad = Nothing
             ' Characters 2 and 3 of the note decide the form: "3-PK" gives "PK", which means
             ' transfer, and "HO" means cash.
-            lPol.FormaUhrady = If(Hot_pk.Substring(2, 2) = "HO", eFormaUhrady.Hotovost, eFormaUhrady.PrevodnyPrikaz)
+            lPol.FormaUhrady = If(Hot_pk.Substring(2, 2) = "HO", eFormaUhrady.HOT, eFormaUhrady.PrevodnyPrikaz)
             lPol.Poznamka = Hot_pk
             lPol.Uhrada = uhrada
             lPol.Datum = CType(OasisHlavicka, tDokladFenrevelShop).Datum

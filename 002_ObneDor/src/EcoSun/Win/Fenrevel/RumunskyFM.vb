@@ -267,7 +267,7 @@ Public Class RumunskyFM
         vSaldoPol.UctovaneInde = True
 
         ' Every payment kind other than the card reader maps to Hotovost.
-        vSaldoPol.FormaUhrady = If(pDruhPlatidla <> eDruhPlatidla.KartovaVycitavackaUctNiejePK, eFormaUhrady.Hotovost, eFormaUhrady.Karta)
+        vSaldoPol.FormaUhrady = If(pDruhPlatidla <> eDruhPlatidla.KartovaVycitavackaUctNiejePK, eFormaUhrady.HOT, eFormaUhrady.Karta)
         vSaldoPol.DruhPlatidla = pDruhPlatidla
         vSaldoPol.Ucet = pUcet
 

@@ -208,10 +208,10 @@ Public Class TlacakPokladnicnyDoklad
         If lPokladnicnyDokladPol Is Nothing Then
             ' Used only when the focused row has no receipt of its own and is not itself cash in
             ' Sklad. Sibling items of the same Saldo are then searched.
-            If lFocusedRow IsNot Nothing AndAlso (lFocusedRow.FormaUhrady <> eFormaUhrady.Hotovost OrElse lFocusedRow.DruhPlatidla <> eDruhPlatidla.Sklad) Then
+            If lFocusedRow IsNot Nothing AndAlso (lFocusedRow.FormaUhrady <> eFormaUhrady.HOT OrElse lFocusedRow.DruhPlatidla <> eDruhPlatidla.Sklad) Then
 
                 ' The first cash item in Sklad that has a receipt wins. Later ones are ignored.
-                Dim lChildren = lFocusedRow.Saldo.Polozky.Cast(Of tSaldoPol)().Where(Function(p) p.FormaUhrady = eFormaUhrady.Hotovost AndAlso p.DruhPlatidla = eDruhPlatidla.Sklad)
+                Dim lChildren = lFocusedRow.Saldo.Polozky.Cast(Of tSaldoPol)().Where(Function(p) p.FormaUhrady = eFormaUhrady.HOT AndAlso p.DruhPlatidla = eDruhPlatidla.Sklad)
                 For Each ltUhrada In lChildren
                     lPokladnicnyDokladPol = DajPokladnicnyDokladPolCore(ltUhrada)
                     If lPokladnicnyDokladPol IsNot Nothing Then
@@ -225,7 +225,7 @@ Public Class TlacakPokladnicnyDoklad
 
     Private Function DajPokladnicnyDokladPolCore(polozka As tSaldoPol) As tPokladnicnyDokladPol
         ' Non-cash rows never resolve to a receipt.
-        If polozka Is Nothing OrElse polozka.FormaUhrady <> eFormaUhrady.Hotovost Then
+        If polozka Is Nothing OrElse polozka.FormaUhrady <> eFormaUhrady.HOT Then
             Return Nothing
         End If
 

@@ -699,7 +699,7 @@ Public Class ExportToXmlPohoda
             Select Case CType(riadokPayment, ObneDor.EcoSun.Data.tDokladVE).FormaUhrady
                 Case ObneDor.EcoSun.Data.eFormaUhrady.Koncept
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "draft")
-                Case ObneDor.EcoSun.Data.eFormaUhrady.Hotovost
+                Case ObneDor.EcoSun.Data.eFormaUhrady.HOT
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "cash")
                 Case ObneDor.EcoSun.Data.eFormaUhrady.Dobierka
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "delivery")
@@ -1620,7 +1620,7 @@ Public Class ExportToXmlPohoda
             Select Case CType(riadokPayment, ObneDor.EcoSun.Data.tDokladVE).FormaUhrady
                 Case ObneDor.EcoSun.Data.eFormaUhrady.Koncept
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "draft")
-                Case ObneDor.EcoSun.Data.eFormaUhrady.Hotovost
+                Case ObneDor.EcoSun.Data.eFormaUhrady.HOT
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "cash")
                 Case ObneDor.EcoSun.Data.eFormaUhrady.Dobierka
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "delivery")

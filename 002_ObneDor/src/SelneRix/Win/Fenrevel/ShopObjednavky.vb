@@ -47,7 +47,7 @@ Namespace SelneRix.Win.Fenrevel
 						' Cash wins when the receipt lists both cash and card. VS_OBJ takes the
 						' receipt Uid, which ties the order back to its receipt.
 						Dim obj = New tDokladODPFV(uow) With {.Typ = dokladTyp, .OBJ = True, .PF = False, .Organizacia = org, .FakturacnaAdresa = org.FakturacnaAdresa, .AdresaDorucenia = If(org.PostovaAdresa, org.FakturacnaAdresa), .Datum = paragon.DatumUzatvorenia, .DatumDanPln = paragon.DatumUzatvorenia, .DphVypocet = If(paragon.ZadavanieCenaBezDPH, eDphVypocet.Nulta, eDphVypocet.Pouzitie),
-							.StavOBJ = tDokladOPF.eStavObjednavky.Uzatvorena, .FormaUhrady = If(paragon.Platidla.Contains("Hotovost"), eFormaUhrady.Hotovost, If(paragon.Platidla.Contains("PlatobnaKarta"), eFormaUhrady.PlatobnaKartaUbezPotvrdeniaUhrady, eFormaUhrady.Ine)), .VS_OBJ = paragon.Uid}
+							.StavOBJ = tDokladOPF.eStavObjednavky.Uzatvorena, .FormaUhrady = If(paragon.Platidla.Contains("Hotovost"), eFormaUhrady.HOT, If(paragon.Platidla.Contains("PlatobnaKarta"), eFormaUhrady.PlatobnaKartaUbezPotvrdeniaUhrady, eFormaUhrady.Ine)), .VS_OBJ = paragon.Uid}
 						' A return is saved as a cancelled credit note, with the originating
 						' receipt's UID kept in the note as RTF.
 						If vratenie Then
