@@ -530,7 +530,7 @@ Partial Friend Class ImportExcelFenrevel
                 Case "L"
                     TypParametra = eParameterTyp.Logicky
                 Case "Z"
-                    TypParametra = eParameterTyp.Zoznam
+                    TypParametra = eParameterTyp.HodnotaZoZoznamu
                 Case "V"
                     TypParametra = eParameterTyp.ValueString
                 Case Else

@@ -117,9 +117,9 @@ Namespace EcoSun.Win.Fenrevel
                     Case "C"
                         typParametra = eParameterTyp.Cislo
                     Case "L"
-                        typParametra = eParameterTyp.Logicka
+                        typParametra = eParameterTyp.Logicky
                     Case "Z"
-                        typParametra = eParameterTyp.Zoznam
+                        typParametra = eParameterTyp.HodnotaZoZoznamu
                     Case "V"
                         typParametra = eParameterTyp.MnohoZoznam
                     Case Else
@@ -313,9 +313,9 @@ Namespace EcoSun.Win.Fenrevel
                         Case "C", "Číslo"
                             typParametra = eParameterTyp.Cislo
                         Case "L", "Logický"
-                            typParametra = eParameterTyp.Logicka
+                            typParametra = eParameterTyp.Logicky
                         Case "Z", "Hodnota zo zoznamu"
-                            typParametra = eParameterTyp.Zoznam
+                            typParametra = eParameterTyp.HodnotaZoZoznamu
                         Case "V", "Viac hodnôt zo zoznamu"
                             typParametra = eParameterTyp.MnohoZoznam
                         Case Else

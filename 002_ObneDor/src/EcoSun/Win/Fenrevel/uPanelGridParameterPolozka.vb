@@ -236,7 +236,7 @@ Public Class uPanelGridParameterPolozka
 
         If e.Column.FieldName = "Hodnota" AndAlso e.ListSourceRowIndex <> System.Int32.MinValue Then
             Select Case CType(view.GetListSourceRowCellValue(e.ListSourceRowIndex, String.Format("{0}.{1}", "Parameter", "Typ")), eParameterTyp)
-                Case eParameterTyp.Logicka
+                Case eParameterTyp.Logicky
                     ' Empty values keep their default text, so an unset logical parameter is not
                     ' shown as "Nie".
                     If e.Value IsNot Nothing AndAlso e.Value.ToString.IsNotEmpty Then
@@ -305,9 +305,9 @@ Public Class uPanelGridParameterPolozka
                         ' The repository is shared, so this format applies to every date cell that
                         ' uses it, not just the current row.
                         e.RepositoryItem.DisplayFormat.FormatString = "dd.MM.yyyy"
-                    Case eParameterTyp.Logicka
+                    Case eParameterTyp.Logicky
                         e.RepositoryItem = lrepositoryCheckEdit
-                    Case eParameterTyp.Zoznam
+                    Case eParameterTyp.HodnotaZoZoznamu
                         If Parameter?.Parameter?.Zoznam IsNot Nothing Then
                             ' Do ComboBoxu generujem len ten zoznam, ktory pri moznosti vyberu len jedneho itemu.
                             ' CheckedCombo generujem pri moznosti viacerych zvolenych itemov.
@@ -321,7 +321,7 @@ Public Class uPanelGridParameterPolozka
                                 e.RepositoryItem = lrepositoryComboBox
                             End If
                         End If
-                    Case eParameterTyp.ZoznamMulti
+                    Case eParameterTyp.ViacHodnotZoZoznamu
                         If Parameter?.Parameter?.Zoznam IsNot Nothing Then
 
                             lrepositoryCheckedComboBox.Items.Clear()
