@@ -36,7 +36,7 @@ Public Class EditPamStravovaniePolozka
 
         BindSearchLookUpEdit(BSearchLookUpEditPracovnyPomer, "CelyNazovPP", _
             New Fw.Data.XPCollectionSun(Me.EditUnitOfWork, GetType(tPamPracovnyPomer), _
-            CriteriaOperator.Parse(String.Format("{0}.{1}=?", "Parametre", "PrispevokNaStravuSposob"), enumSposobStravovania.PocasOvulov)), _
+            CriteriaOperator.Parse(String.Format("{0}.{1}=?", "Parametre", "PrispevokNaStravuSposob"), enumSposobStravovania.Vlastne_stravovacie_zariadenie)), _
             "PracovnyPomer!", _
             New String() {"Cislo", "Zamestnanec.PriezviskoMenoTitul"}, 0)
 

@@ -78,7 +78,7 @@ Public Class InfoVypocetMzdy
         Dim lSorting As New SortingCollection
         ' Ascending order puts bracket i at the same index in both arrays, which DajDan relies on.
         lSorting.Add(New SortProperty("ZakladDaneDo", DevExpress.Xpo.DB.SortingDirection.Ascending))
-        Dim lSadzby As XPCollectionSun = New XPCollectionSun(UOW, GetType(tPamDanSadzba), CriteriaOperator.Parse("Rok=? And TypDane=?", Rok, EnumTypDane.ZakladnaDan))
+        Dim lSadzby As XPCollectionSun = New XPCollectionSun(UOW, GetType(tPamDanSadzba), CriteriaOperator.Parse("Rok=? And TypDane=?", Rok, EnumTypDane.Mesačná))
         lSadzby.Sorting = lSorting
 
         ' With no brackets for the year, both arrays are empty and the tax is always zero.

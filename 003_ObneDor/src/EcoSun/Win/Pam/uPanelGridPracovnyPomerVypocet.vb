@@ -451,7 +451,7 @@ Public Class uPanelGridPracovnyPomerVypocet
                             lNovyPrijem.Fond = lMzdyVypocet.Fond
                             lPrijem = lNovyPrijem
 
-                            If lMzdyVypocet.PracPomer.Parametre.DruhPracovnehoPomeru = enumDruhPracovnehoPomeru.Studenti Then
+                            If lMzdyVypocet.PracPomer.Parametre.DruhPracovnehoPomeru = enumDruhPracovnehoPomeru.Dohoda_o_brigádnickej_činnosti_študenta Then
                                 ' Age is counted by month and year only. Someone born in month 5
                                 ' is 20 in month 5 of the year twenty years later, but 19 in month
                                 ' 4.

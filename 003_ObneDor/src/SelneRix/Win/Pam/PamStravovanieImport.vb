@@ -108,7 +108,7 @@ Public NotInheritable Class PamStravovanieImportSluzba
 
         ' General errors are only collected, not returned. Parsing continues so the preview also
         ' shows row errors.
-        If faktura.Stav = enumPamStavStravovanieFaktura.Uzavrete Then
+        If faktura.Stav = enumPamStavStravovanieFaktura.Uzavreta Then
             vysledok.VseobecneChyby.Add("Do uzavretej faktúry nemožno importovať položky.")
         End If
 
@@ -178,7 +178,7 @@ Public NotInheritable Class PamStravovanieImportSluzba
                 .PracovnyPomer = riadok.PracovnyPomer,
                 .Sadzba = riadok.Sadzba,
                 .PocetJedal = riadok.PocetJedal,
-                .Zdroj = enumPamZdrojStravovaniePolozka.ImportCSV,
+                .Zdroj = enumPamZdrojStravovaniePolozka.Import,
                 .IdentifikatorImportu = vysledok.NazovSuboru & ":" & riadok.Riadok.ToString(CultureInfo.InvariantCulture),
                 .OdtlacokImportu = vysledok.Odtlacok
             }
@@ -262,7 +262,7 @@ Public NotInheritable Class PamStravovanieImportSluzba
         End If
 
         ' The warning leaves Chyba untouched and never blocks the import.
-        If riadok.PracovnyPomer IsNot Nothing AndAlso riadok.PracovnyPomer.Parametre IsNot Nothing AndAlso riadok.PracovnyPomer.Parametre.PrispevokNaStravuSposob <> enumSposobStravovania.Praca Then
+        If riadok.PracovnyPomer IsNot Nothing AndAlso riadok.PracovnyPomer.Parametre IsNot Nothing AndAlso riadok.PracovnyPomer.Parametre.PrispevokNaStravuSposob <> enumSposobStravovania.Vlastne_stravovacie_zariadenie Then
             riadok.Upozornenie = "Pracovný pomer nemá nastavený spôsob stravovania Vlastné stravovacie zariadenie."
         End If
 
