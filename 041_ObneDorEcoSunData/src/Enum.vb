@@ -203,6 +203,7 @@ Public Enum enumZdravotnyStav
     <Description("ID Zdravotné - znížený odvod")> ID_Zdravotné_znížený_odvod = 20
     <Description("RD Zdravotné - znížený odvod")> RD_Zdravotné_znížený_odvod = 21
     <Description("CID Zdravotné - znížený odvod")> CID_Zdravotné_znížený_odvod = 22
+    <System.ComponentModel.Browsable(False)> InvalidaI = 100 ' 003 ImportOsobnyDotaznik: another version's state (read from a questionnaire code) whose retirement-age date it takes
 End Enum
 
 ''' <summary>

@@ -407,6 +407,7 @@ Public Enum EnumPravnySubjekt
     <ComponentModel.Description("Nezaradený")> <ObneDor.Fw.Data.DescriptionEN("Omited")> Nezaradený = 100
     ' g012d: the third kind of 012 ImportIneXml_LorvezoPok's Fyz_Osoba code (30)
     LOSP = 6
+    <System.ComponentModel.Browsable(False)> _Nik = 7 ' 003 uPanelGridAdresaPam: another version's "no legal subject" of an organization not filled in
 End Enum
 
 Public Enum EnumTestovanieSpecifikaciaDodavatela

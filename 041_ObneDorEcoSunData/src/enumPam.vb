@@ -251,6 +251,7 @@ Public Enum enumKamPriemerPPU
     <ComponentModel.Description("Žiaden")> Žiaden
     <ComponentModel.Description("Mesačne")> Mesačne
     <ComponentModel.Description("Štvrťročne")> Štvrťročne
+    <ComponentModel.Browsable(False)> pre_PPU_odmeny = 3 ' 003 ViewPriemer: another version's mark of the items its quarter average sums
 End Enum
 
 
