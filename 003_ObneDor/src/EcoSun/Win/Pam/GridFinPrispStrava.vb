@@ -13,7 +13,7 @@ Public Class GridFinPrispStrava
     ''' <summary>
     ''' Cash contribution is the default when the form is built without a FormParam.
     ''' </summary>
-    Private ReadOnly SposobStravovania As enumSposobStravovania = enumSposobStravovania.Finančný_príspevok_na_stravu
+    Private ReadOnly SposobStravovania As enumSposobStravovania = enumSposobStravovania.Finančný_príspevok
 
     Public Sub New(ByVal lAplikaciaWin As AplikaciaWin)
         MyBase.New(lAplikaciaWin)
@@ -25,9 +25,9 @@ Public Class GridFinPrispStrava
         ' A value matching neither case below keeps the designer title and no DC_Postfix.
         SposobStravovania = in_AkeStravovanie.PomParamInt
         Select Case SposobStravovania
-            Case enumSposobStravovania.Finančný_príspevok_na_stravu
+            Case enumSposobStravovania.Finančný_príspevok
                 Me.Text = "Finančný príspevok na stravu"
-            Case enumSposobStravovania.Gastrokarta
+            Case enumSposobStravovania.Elektronická_stravovacia_karta
                 Me.Text = "Gastro karta"
                 UPanelGridFinPrispStrava1.DC_Postfix = "Karta"
         End Select
@@ -49,9 +49,9 @@ Public Class GridFinPrispStrava
                                                                                                              Rok,
                                                                                                              SposobStravovania))
         Select Case SposobStravovania
-            Case enumSposobStravovania.Finančný_príspevok_na_stravu
+            Case enumSposobStravovania.Finančný_príspevok
                 Me.Text = "Finančný príspevok na stravu"
-            Case enumSposobStravovania.Gastrokarta
+            Case enumSposobStravovania.Elektronická_stravovacia_karta
                 Me.Text = "Gastro karta"
                 UPanelGridFinPrispStrava1.DC_Postfix = "Karta"
         End Select
@@ -73,7 +73,7 @@ Public Class GridFinPrispStrava
                 For Each aFinPrispStrava As tPamFinPrispevokStrava In aColFinPrispStrava
                     Dim aPomFinPrispStrava As tPamFinPrispevokStrava = uow.FindObject(Of tPamFinPrispevokStrava)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"{NameOf(XPObjectBase.Oid)}=?", aFinPrispStrava.Oid))
                     If aPomFinPrispStrava IsNot Nothing Then
-                        aPomFinPrispStrava.PrispevokNaStravuSposob = enumSposobStravovania.Finančný_príspevok_na_stravu
+                        aPomFinPrispStrava.PrispevokNaStravuSposob = enumSposobStravovania.Finančný_príspevok
                     End If
                 Next
                 ' Reached only when at least one record matched, so an empty result writes

@@ -17,7 +17,7 @@ Public Class GridFinPrispStravaKarta
     ''' <summary>
     ''' Stays GastroKarta unless the constructor with FormParam overrides it.
     ''' </summary>
-    ReadOnly SposobStravovania As enumSposobStravovania = Data.enumSposobStravovania.GastroKarta ' tretia možnosť je len v prvej obrazovke, grid je filtrovaný
+    ReadOnly SposobStravovania As enumSposobStravovania = Data.enumSposobStravovania.Elektronická_stravovacia_karta ' tretia možnosť je len v prvej obrazovke, grid je filtrovaný
 
     Private ReadOnly Property PamNastavenia As tNastaveniaPamGlobal
         Get

@@ -95,7 +95,7 @@ Public Class ImportICPV
                     ' the start date exactly. If several match, only the one FindObject returns
                     ' gets the identifier.
                     pp = CType(ImpUow.FindObject(GetType(Data.tPamPracovnyPomer),
-                                    CriteriaOperator.Parse($"{NameOf(Data.tPamPracovnyPomer.Zamestnanec)}.{NameOf(Data.tPamPracovnyPomer.Zamestnanec.RodneCislo)}=? And {NameOf(Data.tPamPracovnyPomer.Parametre)}.{NameOf(Data.tPamPracovnyPomer.Parametre.DruhRLFO)}.{NameOf(Data.tDruhRLFO.TypZamestnancaSP)}=? And {NameOf(Data.tPamPracovnyPomer.Zaciatok)}=?",
+                                    CriteriaOperator.Parse($"{NameOf(Data.tPamPracovnyPomer.Zamestnanec)}.{NameOf(Data.tPamKmen.RodneCislo)}=? And {NameOf(Data.tPamPracovnyPomer.Parametre)}.{NameOf(Data.tPamPracovnyPomerParametre.DruhRLFO)}.{NameOf(Data.tcisDruhRLFO.TypZamestnancaSP)}=? And {NameOf(Data.tPamPracovnyPomer.Zaciatok)}=?",
                                                            _rc, _druhPPvSp, _datum)), Data.tPamPracovnyPomer)
                     If Not pp Is Nothing Then
                         pp.ICPVznec = _icpv
