@@ -186,7 +186,7 @@ Namespace EcoSun.Win.Pam
 
             ' CreateApplicant writes "2"/Žena for anything that is not Muz, so this check is what
             ' keeps other enum values out of the XML.
-            If employee.Pohlavie <> enumPohlavie.Muz AndAlso employee.Pohlavie <> enumPohlavie.Zena Then
+            If employee.Pohlavie <> enumPohlavie.Muž AndAlso employee.Pohlavie <> enumPohlavie.Žena Then
                 errors.Add("Nie je zadané pohlavie zamestnanca.")
             End If
 
@@ -340,7 +340,7 @@ Namespace EcoSun.Win.Pam
                 New XElement(ns + "PersonName",
                     New XElement(ns + "GivenName", Truncate(employee.Meno, 255)),
                     New XElement(ns + "FamilyName", Truncate(employee.Priezvisko, 255))),
-                New XElement(ns + "Sex", CreateCodelist(ns, SexCodelist, If(employee.Pohlavie = enumPohlavie.Muz, "1", "2"), If(employee.Pohlavie = enumPohlavie.Muz, "Muž", "Žena"))),
+                New XElement(ns + "Sex", CreateCodelist(ns, SexCodelist, If(employee.Pohlavie = enumPohlavie.Muž, "1", "2"), If(employee.Pohlavie = enumPohlavie.Muž, "Muž", "Žena"))),
                 New XElement(ns + "Birth", New XElement(ns + "DateOfBirth", FormatDate(employee.DatumNarodenia))),
                 New XElement(ns + "Citizenship", CreateCodelist(ns, CitizenshipCodelist, NormalizeCountryCode(employee.StatObcianstvo.StatKod), employee.StatObcianstvo.Stat)))
 

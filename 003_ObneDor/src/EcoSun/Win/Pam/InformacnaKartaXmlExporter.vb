@@ -269,7 +269,7 @@ Partial Public NotInheritable Class InformacnaKartaXmlExporter
         AddRequiredTextError(errors, employee.Priezvisko, "Priezvisko zamestnanca")
         ' Any value other than Muz or Zena must be rejected here. CreateApplicant maps everything
         ' that is not Muz to code "2" Žena, so an unset sex would otherwise be exported as female.
-        If employee.Pohlavie <> enumPohlavie.Muz AndAlso employee.Pohlavie <> enumPohlavie.Zena Then errors.Add("Nie je zadané pohlavie zamestnanca.")
+        If employee.Pohlavie <> enumPohlavie.Muž AndAlso employee.Pohlavie <> enumPohlavie.Žena Then errors.Add("Nie je zadané pohlavie zamestnanca.")
         If Not HasDate(employee.DatumNarodenia) Then errors.Add("Nie je zadaný dátum narodenia zamestnanca.")
         ' StatObcianstvo and PasVydanyStatom are used without a null check in CreateApplicant, so
         ' both must be present.
@@ -350,8 +350,8 @@ Partial Public NotInheritable Class InformacnaKartaXmlExporter
                                        New XElement(ns + "Sex",
                                                     CreateCodelist(ns,
                                                                    SexCodelist,
-                                                                   If(employee.Pohlavie = enumPohlavie.Muz, "1", "2"),
-                                                                   If(employee.Pohlavie = enumPohlavie.Muz, "Muž", "Žena"))),
+                                                                   If(employee.Pohlavie = enumPohlavie.Muž, "1", "2"),
+                                                                   If(employee.Pohlavie = enumPohlavie.Muž, "Muž", "Žena"))),
                                        New XElement(ns + "Birth",
                                                     New XElement(ns + "DateOfBirth", FormatDate(employee.DatumNarodenia))),
                                        New XElement(ns + "Citizenship",
