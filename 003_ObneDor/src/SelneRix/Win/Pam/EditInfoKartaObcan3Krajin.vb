@@ -4,11 +4,8 @@ Namespace EcoSun.Win.Pam
 Partial Public Class EditInfoKartaObcan3Krajin
     Inherits Fw.Win._frmEditDetail
 
-    Friend WithEvents BLayoutControlItem55 As Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItem56 As Fw.Win.bLayoutControlItem
-    Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
 
-    Public ReadOnly Property EditObjectInfo As SelneRix.Data.tPamInfoKartaObcanEU
+    Public ReadOnly Property EditObjectInfo As EcoSun.Data.tPamInfoKartaObcanEU
 
         Get
             Return EditObject
@@ -88,7 +85,7 @@ Partial Public Class EditInfoKartaObcan3Krajin
         Me.panelAdresaPobytuSR.InitProperties(Me, CType(EditObjectInfo.PracPomer.Zamestnanec, Data.tOsoba).Adresy, NameOf(EditObjectInfo.AdresaPobytuSR))
         Me.panelAdresaTrvalyPobytZahranicie.InitProperties(Me, CType(EditObjectInfo.PracPomer.Zamestnanec, Data.tOsoba).Adresy, NameOf(EditObjectInfo.TrvalyPobytZahranicie))
         ' The workplace address is chosen from the addresses of the employment's own organisation.
-        Me.panelAdresaPamAdresaMiestaVykonu.InitProperties(Me, CType(EditObjectInfo.PracPomer, Data.XpoSelneRix).VlastnaOrganizacia.Adresy, NameOf(EditObjectInfo.AdresaMiestaVykonu))
+        Me.panelAdresaPamAdresaMiestaVykonu.InitProperties(Me, CType(EditObjectInfo.PracPomer, Data.XpoEcoSun).VlastnaOrganizacia.Adresy, NameOf(EditObjectInfo.AdresaMiestaVykonu))
         ' The workplace address panel is set up here only when a workplace organisation is already
         ' chosen.
         If EditObjectInfo.OrganizaciaVykon IsNot Nothing Then
@@ -209,7 +206,7 @@ Partial Public Class EditInfoKartaObcan3Krajin
     ''' lookup. They are not bound.
     ''' </summary>
     Private Sub BSearchLookUpEditXnoVykonZamtel_Leave(sender As Object, e As EventArgs) Handles BSearchLookUpEditXnoVykonZamtel.Leave
-        If Fw.Data.MaHodnotu(BSearchLookUpEditXnoVykonZamtel.EditValue) Then
+        If Fw.Data.DataSpolFun.MaHodnotu(BSearchLookUpEditXnoVykonZamtel.EditValue) Then
             BTextEditVykonIcoZamtel.EditValue = (CType(BSearchLookUpEditXnoVykonZamtel.EditValue, Data.tOrganizacia)).ICO
             If TryCast(CType(BSearchLookUpEditXnoVykonZamtel.EditValue, Data.tOrganizacia), Data.tOrganizaciaBase).FakturacnaAdresa IsNot Nothing Then
                 BTextEditVykonSidlo.EditValue = CType(BSearchLookUpEditXnoVykonZamtel.EditValue, Data.tOrganizaciaBase).FakturacnaAdresa.CelaAdresa
