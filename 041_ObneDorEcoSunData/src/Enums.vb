@@ -409,6 +409,7 @@ Public Enum EnumPravnySubjekt
     LOSP = 6
     ' s13g021d: 021 WebObchodVFP's partner code "O" (a foreign partner)
     <ComponentModel.Browsable(False)> Zahranicny_partner = 7
+    <System.ComponentModel.Browsable(False)> _Nik = 8 ' 003 uPanelGridAdresaPam: another version's "no legal subject" of an organization not filled in
 End Enum
 
 Public Enum EnumTestovanieSpecifikaciaDodavatela
