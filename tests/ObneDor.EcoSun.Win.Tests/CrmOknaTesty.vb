@@ -49,31 +49,10 @@ Public Class CrmOknaTesty
     End Sub
 
     ''' <summary>
-    ''' CRM -> Obchodné prípady opens the business cases' list (GridPripadObchod); Nový opens EditPripadObchod (the list's
-    ''' panel knows its kind, so FormVyberNovehoPripadu is not asked); the user enters the description and presses
-    ''' Uložiť a zavrieť. The case is then in the database.
-    ''' </summary>
-    <Fact>
-    Public Sub ObchodnePripady_NovyPripad_UlozisaDoDatabazy()
-        Dim s = New EcoSunStart()
-        Using s
-            Dim edit = OtvorNovyZMenu(s, "BarCrmAgendyObchodnePripady", "GridPripadObchod", "UPanelGridProjekt",
-                Sub(f)
-                    Zadaj(f, "BTextEditPopis", "Dodávka tepelného čerpadla")
-                End Sub)
-            Assert.Equal("EditPripadObchod", edit)
-            Using uow As New UnitOfWorkEcoSun(s.AppData)
-                Dim pripad = New XPCollection(Of tPripad)(uow).FirstOrDefault(Function(o) o.Popis = "Dodávka tepelného čerpadla")
-                Assert.NotNull(pripad)
-            End Using
-        End Using
-    End Sub
-
-    ''' <summary>
     ''' Starts the program, opens the window of the CRM menu item, presses Nový in
     ''' its panel, lets vypln fill the edit form that opens and presses Uložiť a zavrieť; gives the edit form's type name.
     ''' </summary>
-    Private Shared Function OtvorNovyZMenu(s As EcoSunStart, polozka As String, typOkna As String, panelMeno As String, vypln As Action(Of _frmEditDetail)) As String
+    Friend Shared Function OtvorNovyZMenu(s As EcoSunStart, polozka As String, typOkna As String, panelMeno As String, vypln As Action(Of _frmEditDetail)) As String
         Dim edit As String = Nothing
         Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
             s.Spusti(
@@ -111,7 +90,7 @@ Public Class CrmOknaTesty
     End Function
 
     ''' <summary>Types a value into the editor of the form or panel and leaves it (the binding writes it to the record, the editor is validated).</summary>
-    Private Shared Sub Zadaj(f As Control, meno As String, hodnota As Object)
+    Friend Shared Sub Zadaj(f As Control, meno As String, hodnota As Object)
         Dim editor = DirectCast(f.Controls.Find(meno, True).First(), DevExpress.XtraEditors.BaseEdit)
         editor.EditValue = hodnota
         For Each b As Binding In editor.DataBindings
