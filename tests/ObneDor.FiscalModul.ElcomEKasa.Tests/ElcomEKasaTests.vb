@@ -112,7 +112,7 @@ Public Class ElcomEKasaTests
     <Fact>
     Public Sub DatumCas_ADph()
         Assert.True(Fm.Inicializacia())
-        Dim Novy = Now.AddMinutes(30)
+        Dim Novy = Now.AddMinutes(If(Now.Hour < 23, 30, -30)) ' within today's business day: a receipt on the next day waits for the daily closing
         Assert.True(Fm.DatumCasNastav(Novy.ToString("yyyyMMddHHmmss")))
         Assert.InRange((Fm.DatumCasVrat() - Novy).TotalSeconds, -60, 60)
         ' Group D (4) is not set up in the printer: an item in it is refused.

@@ -114,7 +114,7 @@ Public Class ElcomCommTests
     <Fact>
     Public Sub DatumCas_ADph()
         Assert.True(Fm.Inicializacia())
-        Dim Novy = Now.AddMinutes(30)
+        Dim Novy = Now.AddMinutes(If(Now.Hour < 23, 30, -30)) ' within today's business day: a receipt on the next day waits for the daily closing
         Assert.True(Fm.DatumCasNastav(Novy.ToString("yyyyMMddHHmmss")))
         Assert.InRange((Fm.DatumCasVrat() - Novy).TotalSeconds, -60, 60)
         Assert.True(Fm.DPH_Nastavit(23, 19, 5))
