@@ -428,6 +428,11 @@ Public Enum eCharakterCeny
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> Predajna = 40
     <System.ComponentModel.Browsable(False)> ZADPH = 41
+    ' s14g002l: names of the other data version the sales-price panel (002 uPanelPredajneCeny) uses
+    <System.ComponentModel.Browsable(False)> Obstaravacia = 42
+    <System.ComponentModel.Browsable(False)> Vypoctova = 43
+    <System.ComponentModel.Browsable(False)> Fixna = 44
+    <System.ComponentModel.Browsable(False)> Komplet = 45
 End Enum
 
 #End Region

@@ -183,6 +183,9 @@ Public Enum eDruhCeny
     <Description("Novinka")> Novinka
     ' r8a: member 021's ImportDBF (another version's VFP price-list import) names
     <Description("Neurčená bez DPH")> NeurceneBezDPH = 4
+    ' s14g002l: the other data version's price kinds (002 uPanelPredajneCeny renames their items per customer)
+    <Browsable(False)> Akcia = 5
+    <Browsable(False)> Tip = 6
 End Enum
 
 ''' <summary> Forma uhrady </summary>

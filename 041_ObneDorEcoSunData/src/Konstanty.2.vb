@@ -1165,6 +1165,19 @@ Public Enum eTypKarty
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> RegistrovanyTovar = 40
     <System.ComponentModel.Browsable(False)> Komodita = 41
+    ' s14g002l: names of the other data version the catalogue-card panels (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> VyrobokZmatok = 42
+    <System.ComponentModel.Browsable(False)> Kartaaccesory = 43
+    <System.ComponentModel.Browsable(False)> KartaVyrobokPolotovar = 44
+    <System.ComponentModel.Browsable(False)> Undefined = 45
+    <System.ComponentModel.Browsable(False)> VyrobokVlastnyNakup = 46
+    <System.ComponentModel.Browsable(False)> VyrobnaNorma = 47
+    <System.ComponentModel.Browsable(False)> PolotovarVyroby = 48
+    <System.ComponentModel.Browsable(False)> Skladovy = 49
+    <System.ComponentModel.Browsable(False)> TechnologickeFrakcie = 50
+    <System.ComponentModel.Browsable(False)> VyrobaSluzbaCinnost = 51
+    <System.ComponentModel.Browsable(False)> KontaktnePodstatneMeno = 52
+    <System.ComponentModel.Browsable(False)> VyrobokN = 53
 End Enum
 
 Public Enum eTypMJ

@@ -41,6 +41,8 @@ Public Enum ePlatnostKarty
     <Description("Neplatná karta")> NeplatnaKarta = 1
     <Description("Neplatná po vypredaní")> NeplatnaPoVypredani = 2
     <Description("Neobjednávať")> Neobjednavat = 3
+    ' s14g002l: the other data version's 'not introduced yet' (002 uPanelEditKartaNeskladova keeps it out of the list)
+    <Browsable(False)> Nezavedena = 4
 End Enum
 
 Public Enum ePrepravaPoziadavkaStav

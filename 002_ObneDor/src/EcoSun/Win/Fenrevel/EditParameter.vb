@@ -66,7 +66,7 @@ Public Class EditParameter
 
         ' Only Znaci and ZnaciNaRiadok show the list fields. An empty type hides them.
         If DataSpolFun.MaHodnotu(BImageComboBoxEditeParameterTyp?.EditValue) AndAlso
-            (CInt(BImageComboBoxEditeParameterTyp.EditValue) = eParameterTyp.Znaci OrElse CInt(BImageComboBoxEditeParameterTyp.EditValue) = eParameterTyp.ZnaciNaRiadok) Then
+            (CInt(BImageComboBoxEditeParameterTyp.EditValue) = eParameterTyp.HodnotaZoZoznamu OrElse CInt(BImageComboBoxEditeParameterTyp.EditValue) = eParameterTyp.ViacHodnotZoZoznamu) Then
             BLayoutControlItemZoznam.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             BLayoutControlItemZoznamIneJazyky.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
         Else

@@ -195,7 +195,7 @@ Public Class RptHelperFenrevel
                 Dim KeyDatCislo As String = lIdcislo
                 ' This requires oMemoryParametreRpt and its oReportParObj to be set. The approval
                 ' flag is true only for a confirmed approval.
-                Rpt.GroupsDict.Add(KeyDatCislo, New GroupsReports(0, 0, popisDoklad, doklad, doklad.Oid.ToString, doklad.GetType, oidOrg, poslanmailu, nazovOrg, Rpt.oMemoryParametreRpt.oReportParObj.TypDokladu, doklad.Schvalenie = eWfsStavZaznamu.SchvalovaniePotvrdene, CisloFaRoha))
+                Rpt.GroupsDict.Add(KeyDatCislo, New GroupsReports(0, 0, popisDoklad, doklad, doklad.Oid.ToString, doklad.GetType, oidOrg, poslanmailu, nazovOrg, Rpt.oMemoryParametreRpt.oReportParObj.TypDokladu, doklad.StavSchvalenia = eWfsStavZaznamu.Schválené, CisloFaRoha))
             End If
         End If
     End Sub

@@ -27,7 +27,7 @@ Namespace EcoSun.Win.Fenrevel
         ''' </summary>
         Public Shared Sub PosliMailDodavateloviOBRAREL(ov As tDokladOVPFD, oAplikaciaWin As AplikaciaWin)
             Dim patch As String = String.Empty
-            If (SpolFunES.AutomatGenerovaniePDF_OBJV(ov, oAplikaciaWin, ePrintForm.at.ObjednavkaPreDodavatela_OASIS, patch)) Then
+            If (SpolFunES.AutomatGenerovaniePDF_OBJV(ov, oAplikaciaWin, 172, patch)) Then
                 ' Decides whether an XML is made at all. If not, XmlPatch stays empty and the mail
                 ' goes without XML.
                 Dim XmlVytvorene As Boolean = ov.VytvoritXMLObrarelOBJV()

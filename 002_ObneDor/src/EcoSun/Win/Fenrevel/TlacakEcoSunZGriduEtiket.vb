@@ -50,7 +50,7 @@ Partial Public Class TlacakEcoSunZGriduEtiket
     Public Overrides Sub ChcemPridatVlastne()
         ' Only one-off layouts can be saved as the user's own. Any other state leaves the tree
         ' item unchanged.
-        If oTlacakTree.TypStav <> ObneDor.Fw.Data.eTypStav.TypNaJednoPouzite Then Return
+        If oTlacakTree.TypStav <> eTypStav.MaVlastne Then Return
         ' The indexes and report names must match the Select in Tlac, or a saved layout would
         ' belong to a different report than the one it was printed with.
         Select Case oTlacakTree.ParentIndex

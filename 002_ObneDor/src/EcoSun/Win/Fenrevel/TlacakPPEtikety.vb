@@ -26,7 +26,7 @@ Public Class TlacakPPEtikety
         InitializeComponent()
 
         'tento hovori, v ktorej groupe budu hodnoty, ktore tu updatujem, je dolezity pri Ulozit
-        TypParametrov = eGroupNastavenieTlace.BasicSqlHodnoty
+        TypParametrov = eGroupNastavenieTlace.Vlastne
         Inicializacia()
     End Sub
 

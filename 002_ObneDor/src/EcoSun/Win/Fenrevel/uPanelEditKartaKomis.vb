@@ -60,7 +60,7 @@ Public Class uPanelEditKartaKomis
 
         ' Offers only units of the card's catalog whose UplatnitNa is OBE, SPV or unset.
         SpolFun.BindXpoLookupView(BLookUpEditMjPV, "MJ.Kod",
-                                  DataSpolFun.GetView(Of tMjPV)(ObjectKarta.Uow, CriteriaOperator.Parse("Katalog.Oid = ? And (UplatnitNa = ? Or UplatnitNa = ? Or IsNull(UplatnitNa))", ObjectKarta.Katalog.Oid, eUplatnitMJ.OBE, eUplatnitMJ.SPV), Nothing),
+                                  DataSpolFun.GetView(Of tMjPV)(ObjectKarta.Uow, CriteriaOperator.Parse("Katalog.Oid = ? And (UplatnitNa = ? Or UplatnitNa = ? Or IsNull(UplatnitNa))", ObjectKarta.Katalog.Oid, eUplatnitMJ.PríjemVýdaj, eUplatnitMJ.Príjem), Nothing),
                                   $"{NameOf(tKarta.MjPreObjednavky)}!",
                                   {"MJ.Kod"}, ObjectKarta, 0, -1, "EditValueObject")
 

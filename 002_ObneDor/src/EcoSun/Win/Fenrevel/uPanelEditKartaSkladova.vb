@@ -30,7 +30,7 @@ Partial Public Class uPanelEditKartaSkladova
             'skryjme len technickú vetvu
             BImageComboBoxEditKartaTyp.OdstranItem({eTypKarty.VyrobokZmatok, eTypKarty.Kartaaccesory, eTypKarty.KartaVyrobokPolotovar, eTypKarty.Undefined})
         Else
-            BImageComboBoxEditKartaTyp.OdstranItem({eTypKarty.KartaKomis, eTypKarty.VyrobokZmatok, eTypKarty.Kartaaccesory, eTypKarty.KartaVyrobokPolotovar, eTypKarty.Undefined})
+            BImageComboBoxEditKartaTyp.OdstranItem({eTypKarty.Komis, eTypKarty.VyrobokZmatok, eTypKarty.Kartaaccesory, eTypKarty.KartaVyrobokPolotovar, eTypKarty.Undefined})
         End If
 
         If FormKatalog.AplikaciaData.DajViditelnost("FenrevelModulyRozsirenaVyroba") Then
@@ -107,7 +107,7 @@ Partial Public Class uPanelEditKartaSkladova
         ' The order-unit list offers only units of this card's catalog item whose UplatnitNa is
         ' PreIre, PreObeNaraz or empty. This reads ObjectKarta.Katalog.Oid, so the card must
         ' already have a catalog item here.
-        SpolFun.BindXpoLookupView(BLookUpEditMjPV, "MJ.Kod", DataSpolFun.GetView(Of tMjPV)(CType(ObjectKarta.Uow, UnitOfWorkSun), CriteriaOperator.Parse("Katalog.Oid = ? And (UplatnitNa = ? Or UplatnitNa = ? Or IsNull(UplatnitNa))", ObjectKarta.Katalog.Oid, eUplatnitMJ.PreIre, eUplatnitMJ.PreObeNaraz), Nothing), $"{NameOf(tKartaSkladova.MjPreObjednavky)}!", {"MJ.Kod"}, ObjectKarta)
+        SpolFun.BindXpoLookupView(BLookUpEditMjPV, "MJ.Kod", DataSpolFun.GetView(Of tMjPV)(CType(ObjectKarta.Uow, UnitOfWorkSun), CriteriaOperator.Parse("Katalog.Oid = ? And (UplatnitNa = ? Or UplatnitNa = ? Or IsNull(UplatnitNa))", ObjectKarta.Katalog.Oid, eUplatnitMJ.Príjem, eUplatnitMJ.PríjemVýdaj), Nothing), $"{NameOf(tKartaSkladova.MjPreObjednavky)}!", {"MJ.Kod"}, ObjectKarta)
 
         SpolFun.BindImageComboBoxEditEnum(BImageComboBoxEditPovolitZaporNaKarte, GetType(ePovolitZaporNaKarte), NameOf(tKartaSkladova.PovolitZaporNaKarte), ObjectKarta, False)
         ' The available-stock option uses the same ePovolitZaporNaKarte values as the

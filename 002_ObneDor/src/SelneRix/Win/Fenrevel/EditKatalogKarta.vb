@@ -251,9 +251,9 @@ Public Class EditKatalogKarta
     Private Sub InitProperties()
 
         If Me.Charakter = eCharakter.Katalog Then
-            BarBackgroundColor = Konstanty.BackColorKatalog
+            BarBackgroundColor = EcoSun.Data.Konstanty.BackColorKatalog
         Else
-            BarBackgroundColor = Konstanty.BackColorKarty
+            BarBackgroundColor = EcoSun.Data.Konstanty.BackColorKarty
         End If
 
 

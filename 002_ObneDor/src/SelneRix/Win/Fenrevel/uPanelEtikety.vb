@@ -124,15 +124,15 @@ Public Class uPanelEtikety
 		Public Overrides Sub NaplnZoznam()
 			lAkoZapnutGridove2 = New AkoZapnutGridove(eAkeZaznamyGridu.Ziadne19, True, False)
 			pridajRiadok("Etikety ", "", 1, 0, GetType(TlacakBaseEmpty), GetType(TlacakBaseEmpty), Nothing, GetType(uPanelEtikety), False, 1, Nothing, eTypStav.Ziadny, "")
-			pridajRiadok("Etikety A4", "", 301, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.RIA, "")
-			pridajRiadok("Etikety Paska", "", 302, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.RIA, "")
+			pridajRiadok("Etikety A4", "", 301, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.MaVlastne, "")
+			pridajRiadok("Etikety Paska", "", 302, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.MaVlastne, "")
 			' Rows 305 to 309 exist only when the AZ flag is on.
 			If oAplikaciaWin.AplikaciaData.SpolocneAppData.AZ Then
-				pridajRiadok("Etikety AZ 1", "", 305, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.RIA, "")
-				pridajRiadok("Etikety AZ 2", "", 306, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.RIA, "")
-				pridajRiadok("Etikety AZ 3", "", 307, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.RIA, "")
-				pridajRiadok("Etikety AZ 4", "", 308, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.RIA, "")
-				pridajRiadok("Etikety AZ 5", "", 309, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.RIA, "")
+				pridajRiadok("Etikety AZ 1", "", 305, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.MaVlastne, "")
+				pridajRiadok("Etikety AZ 2", "", 306, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.MaVlastne, "")
+				pridajRiadok("Etikety AZ 3", "", 307, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.MaVlastne, "")
+				pridajRiadok("Etikety AZ 4", "", 308, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.MaVlastne, "")
+				pridajRiadok("Etikety AZ 5", "", 309, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.MaVlastne, "")
 			End If
 		End Sub
 		''' <summary>
@@ -141,7 +141,7 @@ Public Class uPanelEtikety
 		Private Sub DoplnZoznam(ByVal typDokladu As Type)
 			' Is compares exact types, so a subclass of tDokladPE does not get the DataMatrix row.
 			If oAplikaciaWin.AplikaciaData.SpolocneAppData.Rallevik AndAlso Not typDokladu Is Nothing AndAlso typDokladu Is GetType(tDokladPE) Then
-				pridajRiadok("Rallevik DataMatrix", "", 303, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.RIA, "")
+				pridajRiadok("Rallevik DataMatrix", "", 303, 1, GetType(TlacakBaseEmpty), GetType(TlacakSelneRixZGriduEtiket), lAkoZapnutGridove2, GetType(uPanelEtikety), False, 2, GetType(TlacakPPEtikety), eTypStav.MaVlastne, "")
 			End If
 		End Sub
 	End Class
