@@ -262,6 +262,9 @@ Public Enum eCharakterKarty
     <System.ComponentModel.Browsable(False)> Sluzba = 41
     <System.ComponentModel.Browsable(False)> kskcVlastnySortiment = 42
     <System.ComponentModel.Browsable(False)> kskcVlastnyvyrobok = 43
+    ' s14g002l: names of the other data version the catalogue-card side (002 SpolfunOasis: service items) uses
+    <System.ComponentModel.Browsable(False)> SLUZBA_OS = 44
+    <System.ComponentModel.Browsable(False)> SLUZBA_TRANSPORT = 45
 End Enum
 
 #End Region
@@ -432,7 +435,6 @@ Public Enum eCharakterCeny
     <System.ComponentModel.Browsable(False)> Obstaravacia = 42
     <System.ComponentModel.Browsable(False)> Vypoctova = 43
     <System.ComponentModel.Browsable(False)> Fixna = 44
-    <System.ComponentModel.Browsable(False)> Komplet = 45
 End Enum
 
 #End Region

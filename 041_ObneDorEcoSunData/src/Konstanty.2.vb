@@ -1195,6 +1195,8 @@ Public Enum eTypMJ
     <System.ComponentModel.Browsable(False)> Sustava = 12
     <System.ComponentModel.Browsable(False)> Vydaj = 13
     <System.ComponentModel.Browsable(False)> nieje = 14
+    ' s14g002l: the other data version's fixed unit (002 SpolfunOasis compares its Cena_mj)
+    <System.ComponentModel.Browsable(False)> Fixna = 15
 End Enum
 
 Public Enum eTypMJPV

@@ -68,7 +68,7 @@ Partial Public Class uPanelKatalogDoplUdaje
         'Pre zaujimavost, toto treba hneby ak sa to robi takto globalne nastavuje sa to uz v inicializaciicontrolu v designery
         'Teraz sa to riesi v editore lookupu, kde lookup budeme moct nastavovat pre jednotlive lookuppy
         Dim lColP = New XPCollectionSun(oEditKatalog.EditUnitOfWork, GetType(tPrevadzka), False)
-        SpolFun.BindXpoLookup(Me.BLookUpEditXnoPrevadzka, NameOf(tPrevadzka.Nazov), lColP, NameOf(tMJPP.Prevadzka) & "!", {NameOf(tPrevadzka.Nazov)}, oEditKatalog.BindingKatalog)
+        SpolFun.BindXpoLookup(Me.BLookUpEditXnoPrevadzka, NameOf(tPrevadzka.Nazov), lColP, NameOf(tKatalog.Prevadzka) & "!", {NameOf(tPrevadzka.Nazov)}, oEditKatalog.BindingKatalog)
         SpolFun.BindXpoCheckEdit(Me.BCheckEditNieZlavy, NameOf(tKatalog.NieZlavy), oEditKatalog.BindingKatalog)
         SpolFun.BindXpoCheckEdit(Me.BCheckEditNieZlavyAkMnozstevna, NameOf(tKatalog.NieZlavyAkMnozstevna), oEditKatalog.BindingKatalog)
         SpolFun.BindXpoCheckEdit(Me.BCheckEditEvidVyrCisla, NameOf(tKatalog.MaVyrobneCisla), oEditKatalog.BindingKatalog)

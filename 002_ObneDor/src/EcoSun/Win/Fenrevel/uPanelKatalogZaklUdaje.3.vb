@@ -156,7 +156,7 @@ Partial Class uPanelKatalogZaklUdaje
         ' If ObjektKatalog is Nothing, NajCharakter is Nothing, the comparison is not True, and
         ' the checkbox is hidden.
         Dim NajCharakter As Integer? = oEditKatalog?.ObjektKatalog?.Charakter
-        If NajCharakter = eCharakterKarty.ZalohovanyJednorazovyObal Then
+        If NajCharakter = eCharakterKarty.Obal Then
 
             BLayoutControlItemZJO.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditZJO, NameOf(tKatalog.ZalohovanyJednorazovyObal), oEditKatalog.BindingKatalog)

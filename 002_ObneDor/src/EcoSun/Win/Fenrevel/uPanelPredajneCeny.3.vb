@@ -76,11 +76,11 @@ Partial Public Class uPanelPredajneCeny
 
         'Ak jedna z hodnot je nula, dopocitaj z druhej
         If oEditObjectKatalog.CenaNakupBezDph <> 0 And oEditObjectKatalog.CenaNakupSDph = 0 Then
-            PrepoctyOasis.VypocitajCenyZdola(oEditObjectKatalog.CenaNakupBezDph, oEditObjectKatalog.CenaNakupSDph, SadzbaDPH, eCharakterCeny.Komplet)
+            PrepoctyOasis.VypocitajCenyZdola(oEditObjectKatalog.CenaNakupBezDph, oEditObjectKatalog.CenaNakupSDph, SadzbaDPH, eCharakterCeny.Kombinovaná)
         End If
 
         If oEditObjectKatalog.CenaNakupBezDphS <> 0 And oEditObjectKatalog.CenaNakupSDphS = 0 Then
-            PrepoctyOasis.VypocitajCenyZdola(oEditObjectKatalog.CenaNakupBezDphS, oEditObjectKatalog.CenaNakupSDphS, SadzbaDPH, eCharakterCeny.Komplet)
+            PrepoctyOasis.VypocitajCenyZdola(oEditObjectKatalog.CenaNakupBezDphS, oEditObjectKatalog.CenaNakupSDphS, SadzbaDPH, eCharakterCeny.Kombinovaná)
         End If
 
         NabindujPolia(lNavyseNeviaz)
