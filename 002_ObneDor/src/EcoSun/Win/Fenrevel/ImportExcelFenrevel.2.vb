@@ -88,14 +88,14 @@ Namespace EcoSun.Win.Fenrevel
                     ' Otherwise only the deepest node is kept in posledneDitetszGlo.
                     If OznacovatUzlyVMultikategoriach OrElse OznacovatVyssieUzlyVMultikategoriach Then
                         If katalog IsNot Nothing Then
-                            If katalog.StromKategoriiOid.IsEmpty Then
-                                katalog.StromKategoriiOid = ditetszGlo.Oid.ToString
+                            If katalog.CheckedOid.IsEmpty Then
+                                katalog.CheckedOid = ditetszGlo.Oid.ToString
                             Else
-                                Dim strings As String() = katalog.StromKategoriiOid.Split(";"c)
+                                Dim strings As String() = katalog.CheckedOid.Split(";"c)
                                 ' Every entry in StromKategoriiOid must be a GUID, because
                                 ' Guid.Parse throws on any other text.
                                 If Not strings.Select(Function(x) Guid.Parse(x)).ToList().Contains(ditetszGlo.Oid) Then
-                                    katalog.StromKategoriiOid += ";" + ditetszGlo.Oid.ToString
+                                    katalog.CheckedOid += ";" + ditetszGlo.Oid.ToString
                                 End If
                             End If
                         End If
@@ -119,16 +119,16 @@ Namespace EcoSun.Win.Fenrevel
                         ' Consecutive rows for the same card append to the object kept from the
                         ' previous row.
                         If posledneKatalog IsNot Nothing AndAlso katalog.Oid = posledneKatalog.Oid Then
-                            posledneKatalog.StromKategoriiOid += ";" + posledneDitetszGlo
+                            posledneKatalog.CheckedOid += ";" + posledneDitetszGlo
                         Else
-                            If katalog.StromKategoriiOid Is Nothing Or String.IsNullOrEmpty(katalog.StromKategoriiOid) Then
-                                katalog.StromKategoriiOid = posledneDitetszGlo
+                            If katalog.CheckedOid Is Nothing Or String.IsNullOrEmpty(katalog.CheckedOid) Then
+                                katalog.CheckedOid = posledneDitetszGlo
                             Else
                                 ' This is a substring test on the joined text. It works because
                                 ' every GUID string has the same fixed length.
-                                If katalog.StromKategoriiOid.Contains(posledneDitetszGlo) Then
+                                If katalog.CheckedOid.Contains(posledneDitetszGlo) Then
                                 Else
-                                    katalog.StromKategoriiOid += ";" + posledneDitetszGlo
+                                    katalog.CheckedOid += ";" + posledneDitetszGlo
                                 End If
                             End If
                         End If

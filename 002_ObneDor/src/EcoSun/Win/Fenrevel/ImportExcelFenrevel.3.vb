@@ -79,7 +79,7 @@ Namespace EcoSun.Win.Fenrevel
             ' first, so a document flagged as both receipt and issue gets the receipt unit.
             If DirectCast(polozkaDokl.DokladFenrevel, tDokladFenrevelShop).TpohPrijem Then
                 If polozkaDokl.SkladKarta.Katalog.PrijmovaMJ IsNot Nothing Then
-                    polozkaDokl = NaplnMJPV(polozkaDokl, eTypMJPV.PMJ)
+                    polozkaDokl = NaplnMJPV(polozkaDokl, eTypMJPV.PrijmovaMJ)
                     ' A package count is copied only when the chosen unit is a package, so the
                     ' line starts with the number of pieces already filled in.
                     If polozkaDokl.MJPV.Typ = eTypMJ.Balenie Then 'zrychlenie vkladania
@@ -88,7 +88,7 @@ Namespace EcoSun.Win.Fenrevel
                 End If
             ElseIf DirectCast(polozkaDokl.DokladFenrevel, tDokladFenrevelShop).TpohVydaj Then
                 If polozkaDokl.SkladKarta.Katalog.VydajovaMJ IsNot Nothing Then
-                    polozkaDokl = NaplnMJPV(polozkaDokl, eTypMJPV.VMJ)
+                    polozkaDokl = NaplnMJPV(polozkaDokl, eTypMJPV.VydajovaMJ)
                     If polozkaDokl.MJPV.Typ = eTypMJ.Balenie Then 'zrychlenie vkladania
                         polozkaDokl.Balenie = KusyVydaj
                     End If
@@ -103,10 +103,10 @@ Namespace EcoSun.Win.Fenrevel
         ''' eTypMJPV value leaves the line unchanged.
         ''' </summary>
         Private Function NaplnMJPV(polozkaDokl As tPol, typMJPV As eTypMJPV) As tPol
-            If typMJPV = eTypMJPV.PMJ Then
+            If typMJPV = eTypMJPV.PrijmovaMJ Then
                 polozkaDokl.MJPV = polozkaDokl.SkladKarta.Katalog.PrijmovaMJ
                 polozkaDokl.MJ = polozkaDokl.SkladKarta.Katalog.PrijmovaMJ.MJ
-            ElseIf typMJPV = eTypMJPV.VMJ Then
+            ElseIf typMJPV = eTypMJPV.VydajovaMJ Then
                 polozkaDokl.MJPV = polozkaDokl.SkladKarta.Katalog.VydajovaMJ
                 polozkaDokl.MJ = polozkaDokl.SkladKarta.Katalog.VydajovaMJ.MJ
             End If
@@ -155,7 +155,7 @@ Namespace EcoSun.Win.Fenrevel
 
                 If String.IsNullOrEmpty(Skupina) Then Continue For
 
-                AplikaciaWin.SplashUpdate($"Skupina: {Skupina} - {Nazov}", , r)
+                AplikaciaWin.SplashUpdate($"Skupina: {Skupina} - {Nazov}", "", r)
                 skup = uow.FindObject(Of tKartaSkupina)(CriteriaOperator.Parse($"{NameOf(tKartaSkupina.Skupina)} = ?", Skupina))
                 If skup Is Nothing Then
                     skup = New tKartaSkupina(uow)
@@ -210,7 +210,7 @@ Namespace EcoSun.Win.Fenrevel
 
                 If String.IsNullOrEmpty(dCislo) Then Continue For
 
-                AplikaciaWin.SplashUpdate($"Cislo: {dCislo} - {dNazov}", , r)
+                AplikaciaWin.SplashUpdate($"Cislo: {dCislo} - {dNazov}", "", r)
                 Dim skl As tSklad = Nothing
                 Dim vsetkoOK As Boolean = False
                 Dim preRozhodnut As Boolean = False
@@ -286,7 +286,7 @@ Namespace EcoSun.Win.Fenrevel
 
                 If String.IsNullOrEmpty(rSarza) Or String.IsNullOrEmpty(rCisloKarty) Or String.IsNullOrEmpty(rSkladNazov) Then Continue For
 
-                AplikaciaWin.SplashUpdate($"Cislo: {rSarza} - {rCisloKarty}", , r)
+                AplikaciaWin.SplashUpdate($"Cislo: {rSarza} - {rCisloKarty}", "", r)
                 ' The card is matched by catalogue number together with warehouse number. A row
                 ' without a matching card is skipped silently and not counted.
                 karta = uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.Cislo=? and {NameOf(tKarta.Sklad)}.Cislo = ? ", rCisloKarty, rSkladNazov))
@@ -379,7 +379,7 @@ Namespace EcoSun.Win.Fenrevel
                 ' update the same position.
                 rNazov = Retazce.RemoveXtraSpaces(rNazov)
 
-                AplikaciaWin.SplashUpdate($"Skladová pozícia: {rNazov}", , riadok, False)
+                AplikaciaWin.SplashUpdate($"Skladová pozícia: {rNazov}", "", riadok, False)
 
                 ' Positions are matched by name only, not by warehouse. The warehouse is stored as
                 ' plain text and is overwritten on every match.
@@ -458,7 +458,7 @@ Namespace EcoSun.Win.Fenrevel
 
                 If String.IsNullOrEmpty(rSkladovaPozicia) Or String.IsNullOrEmpty(rCisloKarty) Or String.IsNullOrEmpty(rSklad) Then Continue For
 
-                AplikaciaWin.SplashUpdate($"Cislo: {rSkladovaPozicia} - {rCisloKarty}", , r)
+                AplikaciaWin.SplashUpdate($"Cislo: {rSkladovaPozicia} - {rCisloKarty}", "", r)
                 karta = uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.Cislo=? and {NameOf(tKarta.Sklad)}.Cislo = ? ", rCisloKarty, rSklad))
                 If karta Is Nothing Then Continue For
                 ' The stock record is keyed by card and position name, and it is looked up before

@@ -108,33 +108,33 @@ Namespace EcoSun.Win.Fenrevel
                 If Not String.IsNullOrEmpty(value6) Then
                     Select Case value6.ToUpper
                         Case "PEVNA", "PEVNÁ"
-                            obj.AkaCena = eCenaKomponentu.Pevna
+                            obj.AkaCena = eCenaKomponentu.Pevná
                         Case "SKLADOVA", "SKLADOVÁ"
-                            obj.AkaCena = eCenaKomponentu.Skladova
+                            obj.AkaCena = eCenaKomponentu.Skladová
                         Case "NAKUPNA", "NÁKUPNÁ"
-                            obj.AkaCena = eCenaKomponentu.Nakupna
+                            obj.AkaCena = eCenaKomponentu.Nákupná_cena
                         Case "NAKUPNA S ON", "NÁKUPNÁ S ON", "NAKUPNA CENA S ON", "NÁKUPNÁ CENA S ON"
-                            obj.AkaCena = eCenaKomponentu.NakupnaSON
+                            obj.AkaCena = eCenaKomponentu.Nákupná_cena_s_ON
                         Case "KALKULACNA", "KALKULAČNÁ"
-                            obj.AkaCena = eCenaKomponentu.Kalkulacna
+                            obj.AkaCena = eCenaKomponentu.Kalkulačná
                         Case "CENA 1", "1"
-                            obj.AkaCena = eCenaKomponentu.Cena1
+                            obj.AkaCena = eCenaKomponentu.Cena_1
                         Case "CENA 2", "2"
-                            obj.AkaCena = eCenaKomponentu.Cena2
+                            obj.AkaCena = eCenaKomponentu.Cena_2
                         Case "CENA 3", "3"
-                            obj.AkaCena = eCenaKomponentu.Cena3
+                            obj.AkaCena = eCenaKomponentu.Cena_3
                         Case "CENA 4", "4"
-                            obj.AkaCena = eCenaKomponentu.Cena4
+                            obj.AkaCena = eCenaKomponentu.Cena_4
                         Case "CENA 5", "5"
-                            obj.AkaCena = eCenaKomponentu.Cena5
+                            obj.AkaCena = eCenaKomponentu.Cena_5
                         Case "CENA 6", "6"
-                            obj.AkaCena = eCenaKomponentu.Cena6
+                            obj.AkaCena = eCenaKomponentu.Cena_6
                         Case "CENA 7", "7"
-                            obj.AkaCena = eCenaKomponentu.Cena7
+                            obj.AkaCena = eCenaKomponentu.Cena_7
                         Case "CENA 8", "8"
-                            obj.AkaCena = eCenaKomponentu.Cena8
+                            obj.AkaCena = eCenaKomponentu.Cena_8
                         Case Else
-                            obj.AkaCena = eCenaKomponentu.Skladova
+                            obj.AkaCena = eCenaKomponentu.Skladová
                     End Select
                 End If
                 If Not String.IsNullOrEmpty(value7) And Not String.IsNullOrEmpty(value6) Then
@@ -142,7 +142,7 @@ Namespace EcoSun.Win.Fenrevel
                     ' is ignored otherwise.
                     If value6.ToUpper = "PEVNA" Or value6.ToUpper = "PEVNÁ" Then obj.CenaPevna = GetCDec(value7)
                 End If
-                If Not String.IsNullOrEmpty(value8) Then obj.PoradieRiadku = GetCDec(value8)
+                If Not String.IsNullOrEmpty(value8) Then obj.iPoradieRiadku = GetCDec(value8)
                 If Not String.IsNullOrEmpty(value9) Then
                     ' The category name is matched without regard to case, and no match leaves the
                     ' current category in place.

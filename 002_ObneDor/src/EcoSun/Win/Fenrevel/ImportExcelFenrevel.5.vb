@@ -90,7 +90,7 @@ Partial Class ImportExcelFenrevel
                 KartaAleboKatalog(karta, katalog, strCenaNaKarteDPH, GetCDec(RowCenaSDPH))
 
                 If RowCenaBezDPH.IsEmpty Then
-                    VypocitajCenyZhora(cenaNaKarteBezDPH, GetCDec(RowCenaSDPH), DPHSadzba, eCharakterCeny.kcStranaJa, oAplikaciaData.Nastavenia.GlobalOasis.ZaokruhleniePredajnychCien, False)
+                    VypocitajCenyZhora(cenaNaKarteBezDPH, GetCDec(RowCenaSDPH), DPHSadzba, eCharakterCeny.Maloobchodná, oAplikaciaData.Nastavenia.GlobalOasis.ZaokruhleniePredajnychCien, False)
                     KartaAleboKatalog(karta, katalog, strCenaNaKarteBezDPH, cenaNaKarteBezDPH)
                 End If
                 ZmenaCeny = True
@@ -103,7 +103,7 @@ Partial Class ImportExcelFenrevel
                 ' This is the mirror case: only the price without VAT is given, so the price with
                 ' VAT is calculated upward from it.
                 If RowCenaSDPH.IsEmpty Then
-                    VypocitajCenyZdola(GetCDec(RowCenaBezDPH), cenaNaKarteDPH, DPHSadzba, eCharakterCeny.kcStranaCenova, oAplikaciaData.Nastavenia.GlobalOasis.ZaokruhleniePredajnychCien, False)
+                    VypocitajCenyZdola(GetCDec(RowCenaBezDPH), cenaNaKarteDPH, DPHSadzba, eCharakterCeny.Veľkoobchodná, oAplikaciaData.Nastavenia.GlobalOasis.ZaokruhleniePredajnychCien, False)
                     KartaAleboKatalog(karta, katalog, strCenaNaKarteDPH, cenaNaKarteDPH)
                 End If
                 ZmenaCeny = True
@@ -509,7 +509,7 @@ Partial Class ImportExcelFenrevel
             Artikel.Cislo = strCisloSub
             Artikel.Nazov = strNazovSub
             ' The Typ column is only checked for presence. The character is always Artikel.
-            Artikel.Charakter = eCharakterKarty.Artikel
+            Artikel.Charakter = eCharakterKarty.Skladová
             Artikel.DphSadzba = DphSadzba
 
             zaznamCounter += 1

@@ -42,7 +42,7 @@ Partial Friend Class ImportExcelFenrevel
         Dim uow As New UnitOfWorkEcoSun(oAplikaciaData)
         uow.WriteLog = False
 
-        SplashInit(totalRows, "Import dát z Excelu", "Normy", "", True, False)
+        AplikaciaWin.SplashInit(totalRows, "Import dát z Excelu", "Normy", "", True, False)
 
         Dim objektKarta As Boolean = False
         Dim karta As tKatalog = Nothing
@@ -138,9 +138,9 @@ Partial Friend Class ImportExcelFenrevel
 
                         Dim findNorma As tVykonovaNorma = find.First
 
-                        If cPoradieNormy <> findNorma.PoradoveCislo Then
-                            zapisLogovyRiadok($"zmena: riadok {riadok} - poradie zmenené z ""{findNorma.PoradoveCislo}"" na ""{cPoradieNormy}""")
-                            findNorma.PoradoveCislo = cPoradieNormy
+                        If cPoradieNormy <> findNorma.iPoradieRiadku Then
+                            zapisLogovyRiadok($"zmena: riadok {riadok} - poradie zmenené z ""{findNorma.iPoradieRiadku}"" na ""{cPoradieNormy}""")
+                            findNorma.iPoradieRiadku = cPoradieNormy
                             uow.CommitChanges()
                         End If
                     End If
@@ -153,7 +153,7 @@ Partial Friend Class ImportExcelFenrevel
                 dNorma.Operacia = normaOperacia
                 dNorma.KusyZaHod = IksNormyKusyZaHodCIS
 
-                If String.IsNullOrEmpty(IksNormyPoradoveCislo) = False Then dNorma.PoradoveCislo = GetCDec(IksNormyPoradoveCislo)
+                If String.IsNullOrEmpty(IksNormyPoradoveCislo) = False Then dNorma.iPoradieRiadku = GetCDec(IksNormyPoradoveCislo)
 
                 ' An unknown class, level or coefficient is left unset without a log line. Only
                 ' the card, the operation and the piece count are reported.
@@ -191,7 +191,7 @@ Partial Friend Class ImportExcelFenrevel
                 ' do not move the splash bar.
                 progress += 1
 
-                SplashUpdate($"Číslo normy: {IksDajKartu}", "", progress, False)
+                AplikaciaWin.SplashUpdate($"Číslo normy: {IksDajKartu}", "", progress, False)
 
                 ' This counts created norms, not errors, and it is the total handed to
                 ' KoniecLogSubor.
@@ -248,7 +248,7 @@ Partial Friend Class ImportExcelFenrevel
         ' Application logic stays off for the whole import and is switched back on after the loop.
         uow.AplikacnaLogikaVypnuta = True
 
-        SplashInit(totalRows, "Import dát z Excelu", "IndividualnyCennik", "", True, True)
+        AplikaciaWin.SplashInit(totalRows, "Import dát z Excelu", "IndividualnyCennik", "", True, True)
 
         Dim pocetImportovanych As Integer = 0
         Dim Chybys As Integer = 0
@@ -281,7 +281,7 @@ Partial Friend Class ImportExcelFenrevel
 
             progress += 1
 
-            SplashUpdate($"Číslo položky: {IksCisloPolozky}, názov položky: {IksNazovPolozky}", "", progress, False)
+            AplikaciaWin.SplashUpdate($"Číslo položky: {IksCisloPolozky}, názov položky: {IksNazovPolozky}", "", progress, False)
 
             ' A row needs a price list name and at least one of the two prices. Rows without them
             ' are counted as errors but get no log line.
@@ -366,7 +366,7 @@ Partial Friend Class ImportExcelFenrevel
                     PrepoctyOasis.VypocitajCenyZhora(oPolozka.CenaBezDph,
                                       oPolozka.CenaDph,
                                       oKatalog.DphSadzba,
-                                      eCharakterCeny.Vstupna_v_Sume,
+                                      eCharakterCeny.Maloobchodná,
                                       999,
                                       False)
                 ElseIf IksCenaBezDph.IsNotEmpty And IksCenaDph.IsEmpty Then
@@ -374,7 +374,7 @@ Partial Friend Class ImportExcelFenrevel
                     PrepoctyOasis.VypocitajCenyZdola(oPolozka.CenaBezDph,
                                       oPolozka.CenaDph,
                                       oKatalog.DphSadzba,
-                                      eCharakterCeny.PovodnaVstupna_v_Cene_bez_DPH,
+                                      eCharakterCeny.Veľkoobchodná,
                                       999,
                                       False)
                 End If

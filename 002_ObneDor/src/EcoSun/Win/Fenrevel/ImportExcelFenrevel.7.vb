@@ -232,7 +232,7 @@ Partial Friend Class ImportExcelFenrevel
                 ' non-returnable packaging entry is also reused, so re-importing updates rows
                 ' instead of adding duplicates. The last match wins.
                 For Each pvmj As tMjPV In itemCartdDocument.VsetkyMJ
-                    If (pvmj.MJ.Equals(mj)) OrElse (itemTyp.Equals("ON") AndAlso pvmj.Typ = eTypMJ.obal_nevratny) Then
+                    If (pvmj.MJ.Equals(mj)) OrElse (itemTyp.Equals("ON") AndAlso pvmj.Typ = eTypMJ.ObalNeoddeliteľný) Then
                         itemMJPV = pvmj
                         najdenaAktualnaMJ = True
                     Else
@@ -280,33 +280,33 @@ Partial Friend Class ImportExcelFenrevel
                     itemMJPV.MJ = mj
                     itemMJPV.ReferencnaMJ = obalKatalogovaKarta.MJ
                     itemMJPV.Konstanta = Decimal.One
-                    itemMJPV.Funkcia = eFunkciaMJ.nasobi
+                    itemMJPV.Funkcia = eFunkciaMJ.Krát
                 End If
 
                 ' Only the four codes validated above reach this point, so Case Else is never
                 ' taken.
                 Select Case itemTyp
                     Case "M"
-                        itemMJPV.Typ = eTypMJ.merna
+                        itemMJPV.Typ = eTypMJ.MJ
                     Case "B"
                         itemMJPV.Typ = eTypMJ.balenie
                     Case "OO"
-                        itemMJPV.Typ = eTypMJ.obal
+                        itemMJPV.Typ = eTypMJ.ObalOddeliteľný
                     Case "ON"
-                        itemMJPV.Typ = eTypMJ.obal_nevratny
+                        itemMJPV.Typ = eTypMJ.ObalNeoddeliteľný
                     Case Else
-                        itemMJPV.Typ = eTypMJ.merna
+                        itemMJPV.Typ = eTypMJ.MJ
                 End Select
 
                 ' This runs for every type, including ON, and takes the sheet's Funkcia column. An
                 ' empty or unknown value means multiply.
                 Select Case itemFunkcia
                     Case "*"
-                        itemMJPV.Funkcia = eFunkciaMJ.nasobi
+                        itemMJPV.Funkcia = eFunkciaMJ.Krát
                     Case "/"
-                        itemMJPV.Funkcia = eFunkciaMJ.deli
+                        itemMJPV.Funkcia = eFunkciaMJ.Deleno
                     Case Else
-                        itemMJPV.Funkcia = eFunkciaMJ.nasobi
+                        itemMJPV.Funkcia = eFunkciaMJ.Krát
                 End Select
 
                 'UplatnitNa
@@ -315,13 +315,13 @@ Partial Friend Class ImportExcelFenrevel
                 ' Empty or unknown values mean both directions.
                 Select Case itemUplatnitNa
                     Case "P"
-                        itemMJPV.UplatnitNa = eUplatnitMJ.na_priebeh
+                        itemMJPV.UplatnitNa = eUplatnitMJ.Príjem
                     Case "V"
-                        itemMJPV.UplatnitNa = eUplatnitMJ.na_vydaj
+                        itemMJPV.UplatnitNa = eUplatnitMJ.Výdaj
                     Case "PV"
-                        itemMJPV.UplatnitNa = eUplatnitMJ.obojsmerne
+                        itemMJPV.UplatnitNa = eUplatnitMJ.PríjemVýdaj
                     Case Else
-                        itemMJPV.UplatnitNa = eUplatnitMJ.obojsmerne
+                        itemMJPV.UplatnitNa = eUplatnitMJ.PríjemVýdaj
                 End Select
 
                 'Zadavaj obe
@@ -340,9 +340,9 @@ Partial Friend Class ImportExcelFenrevel
                 'Vypocet ceny
                 Select Case itemVypoctoCeny
                     Case "1"
-                        itemMJPV.VypocetCeny = eVypocetCenyMJPV.Standard
+                        itemMJPV.VypocetCeny = eVypocetCenyMJPV.Prepočet
                     Case "2"
-                        itemMJPV.VypocetCeny = eVypocetCenyMJPV.Priraz
+                        itemMJPV.VypocetCeny = eVypocetCenyMJPV.PrepočetKoeficient
                         itemMJPV.Prirazka = itemPrirazka.ToDecimal()
 
                         'Zaokruhlenie
@@ -352,13 +352,13 @@ Partial Friend Class ImportExcelFenrevel
                         ' rounding.
                         Select Case itemZaokruhlenie
                             Case "nezaokrúhlovať", "nezaokruhlovat"
-                                itemMJPV.Zaokruhlenie = eZaokruhlenieCenyMJPV.bez
+                                itemMJPV.Zaokruhlenie = eZaokruhlenieCenyMJPV.Nezaokrúhlovať
                             Case "celé", "cele"
-                                itemMJPV.Zaokruhlenie = eZaokruhlenieCenyMJPV.cele
+                                itemMJPV.Zaokruhlenie = eZaokruhlenieCenyMJPV.Celé
                             Case "celénahor", "celenahor"
-                                itemMJPV.Zaokruhlenie = eZaokruhlenieCenyMJPV.celenahor
+                                itemMJPV.Zaokruhlenie = eZaokruhlenieCenyMJPV.CeléNahor
                             Case "celénadol", "celenadol"
-                                itemMJPV.Zaokruhlenie = eZaokruhlenieCenyMJPV.celenadol
+                                itemMJPV.Zaokruhlenie = eZaokruhlenieCenyMJPV.CeléNadol
                             Case "desatiny"
                                 itemMJPV.Zaokruhlenie = eZaokruhlenieCenyMJPV.desatiny
                             Case "desatinynahor"
@@ -368,12 +368,12 @@ Partial Friend Class ImportExcelFenrevel
                             Case "stotiny"
                                 itemMJPV.Zaokruhlenie = eZaokruhlenieCenyMJPV.stotiny
                             Case "tisíciny", "tisiciny"
-                                itemMJPV.Zaokruhlenie = eZaokruhlenieCenyMJPV.tisiciny
+                                itemMJPV.Zaokruhlenie = eZaokruhlenieCenyMJPV.Tisíciny
                             Case Else
-                                itemMJPV.Zaokruhlenie = eZaokruhlenieCenyMJPV.bez
+                                itemMJPV.Zaokruhlenie = eZaokruhlenieCenyMJPV.Nezaokrúhlovať
                         End Select
                     Case "3"
-                        itemMJPV.VypocetCeny = eVypocetCenyMJPV.Cena_Vypocet
+                        itemMJPV.VypocetCeny = eVypocetCenyMJPV.PevnáCena
                         itemMJPV.PredajnaCena = itemCena.ToDecimal()
 
                         'Typ ceny
@@ -382,14 +382,14 @@ Partial Friend Class ImportExcelFenrevel
                         ' Unknown or empty price type means price without VAT.
                         Select Case itemTypCeny
                             Case "sdph"
-                                itemMJPV.TypCeny = eTypCenyMJPV.s_DPH
+                                itemMJPV.TypCeny = eTypCenyMJPV.SDPH
                             Case "bezdph"
-                                itemMJPV.TypCeny = eTypCenyMJPV.bez_DPH
+                                itemMJPV.TypCeny = eTypCenyMJPV.BezDPH
                             Case Else
-                                itemMJPV.TypCeny = eTypCenyMJPV.bez_DPH
+                                itemMJPV.TypCeny = eTypCenyMJPV.BezDPH
                         End Select
                     Case "4"
-                        itemMJPV.VypocetCeny = eVypocetCenyMJPV.Cenova_Hladina
+                        itemMJPV.VypocetCeny = eVypocetCenyMJPV.CenováHladina
                         'CenovaHladina
 
                         itemCenovaHladina = itemCenovaHladina?.ToLower()
@@ -397,26 +397,26 @@ Partial Friend Class ImportExcelFenrevel
                         ' Unknown or empty price level means cena1.
                         Select Case itemCenovaHladina
                             Case "cena1"
-                                itemMJPV.CenovaHladina = eCenoveHladiny.cena1
+                                itemMJPV.CenovaHladina = eCenoveHladiny.Cena_1
                             Case "cena2"
-                                itemMJPV.CenovaHladina = eCenoveHladiny.cena2
+                                itemMJPV.CenovaHladina = eCenoveHladiny.Cena_2
                             Case "cena3"
-                                itemMJPV.CenovaHladina = eCenoveHladiny.cena3
+                                itemMJPV.CenovaHladina = eCenoveHladiny.Cena_3
                             Case "cena4"
-                                itemMJPV.CenovaHladina = eCenoveHladiny.cena4
+                                itemMJPV.CenovaHladina = eCenoveHladiny.Cena_4
                             Case "cena5"
-                                itemMJPV.CenovaHladina = eCenoveHladiny.cena5
+                                itemMJPV.CenovaHladina = eCenoveHladiny.Cena_5
                             Case "cena6"
-                                itemMJPV.CenovaHladina = eCenoveHladiny.cena6
+                                itemMJPV.CenovaHladina = eCenoveHladiny.Cena_6
                             Case "cena7"
-                                itemMJPV.CenovaHladina = eCenoveHladiny.cena7
+                                itemMJPV.CenovaHladina = eCenoveHladiny.Cena_7
                             Case "cena8"
-                                itemMJPV.CenovaHladina = eCenoveHladiny.cena8
+                                itemMJPV.CenovaHladina = eCenoveHladiny.Cena_8
                             Case Else
-                                itemMJPV.CenovaHladina = eCenoveHladiny.cena1
+                                itemMJPV.CenovaHladina = eCenoveHladiny.Cena_1
                         End Select
                     Case Else
-                        itemMJPV.VypocetCeny = eVypocetCenyMJPV.Standard
+                        itemMJPV.VypocetCeny = eVypocetCenyMJPV.Prepočet
                 End Select
 
                 'vlozenieParametrovPre obal
@@ -532,7 +532,7 @@ Partial Friend Class ImportExcelFenrevel
                 Case "Z"
                     TypParametra = eParameterTyp.HodnotaZoZoznamu
                 Case "V"
-                    TypParametra = eParameterTyp.ValueString
+                    TypParametra = eParameterTyp.ViacHodnotZoZoznamu
                 Case Else
                     MyBase.zapisLogovyRiadok(String.Format("&CNa riadku {0} je neplatný typ parametra: {1}", i, ParamTyp))
                     countErr += 1

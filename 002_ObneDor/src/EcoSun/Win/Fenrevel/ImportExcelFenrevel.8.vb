@@ -121,11 +121,11 @@ Namespace EcoSun.Win.Fenrevel
                     Case "Z"
                         typParametra = eParameterTyp.HodnotaZoZoznamu
                     Case "V"
-                        typParametra = eParameterTyp.MnohoZoznam
+                        typParametra = eParameterTyp.ViacHodnotZoZoznamu
                     Case Else
                         ' An unknown or empty type code does not reject the row. The parameter is
                         ' stored as Nedefinovany.
-                        typParametra = eParameterTyp.Nedefinovany
+                        typParametra = eParameterTyp.BezTypu
                 End Select
 
                 ' An existing parameter is overwritten with this row's type, list and
@@ -317,9 +317,9 @@ Namespace EcoSun.Win.Fenrevel
                         Case "Z", "Hodnota zo zoznamu"
                             typParametra = eParameterTyp.HodnotaZoZoznamu
                         Case "V", "Viac hodnôt zo zoznamu"
-                            typParametra = eParameterTyp.MnohoZoznam
+                            typParametra = eParameterTyp.ViacHodnotZoZoznamu
                         Case Else
-                            typParametra = eParameterTyp.Nedefinovany
+                            typParametra = eParameterTyp.BezTypu
                     End Select
 
                     parameterPolozka.Parameter = rowParameter

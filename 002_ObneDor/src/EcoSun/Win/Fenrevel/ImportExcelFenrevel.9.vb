@@ -73,15 +73,15 @@ Namespace EcoSun.Win.Fenrevel
                     Case "T", "TOVAR", "S", "SKLADOVA", "SKLADOVÁ"
                         typ = eTypKarty.Tovar
                     Case "M", "MATERIAL", "MATERIÁL"
-                        typ = eTypKarty.Material
+                        typ = eTypKarty.Materiál
                     Case "V", "VYROBOK", "VÝROBOK"
-                        typ = eTypKarty.Vyrobok
+                        typ = eTypKarty.Výrobok
                     Case "K", "KOMIS"
                         typ = eTypKarty.Komis
                     Case "N", "NESKLADOVA", "NESKLADOVÁ"
-                        typ = eTypKarty.Neskladova
+                        typ = eTypKarty.Neskladová
                     Case "A", "SADA"
-                        typ = eTypKarty.Suciastka
+                        typ = eTypKarty.Sada
                     Case "O", "OBAL"
                         typ = eTypKarty.Obal
                 End Select
@@ -93,12 +93,12 @@ Namespace EcoSun.Win.Fenrevel
                     Dim preUpravy As Boolean = False
 
                     Select Case typ
-                        Case eTypKarty.Tovar, eTypKarty.Material, eTypKarty.Vyrobok
-                            If katCharakter <> eCharakterKarty.Neurceny Then preUpravy = True
+                        Case eTypKarty.Tovar, eTypKarty.Materiál, eTypKarty.Výrobok
+                            If katCharakter <> eCharakterKarty.Skladová Then preUpravy = True
                         Case eTypKarty.Komis
-                            If katCharakter <> eCharakterKarty.Komis AndAlso katCharakter <> eCharakterKarty.Neurceny Then preUpravy = True
-                        Case eTypKarty.Neskladova, eTypKarty.Suciastka
-                            If katCharakter <> eCharakterKarty.Neskladovy Then preUpravy = True
+                            If katCharakter <> eCharakterKarty.Komis AndAlso katCharakter <> eCharakterKarty.Skladová Then preUpravy = True
+                        Case eTypKarty.Neskladová, eTypKarty.Sada
+                            If katCharakter <> eCharakterKarty.Neskladová Then preUpravy = True
                         Case eTypKarty.Obal
                             If katCharakter <> eCharakterKarty.Obal Then preUpravy = True
                     End Select
@@ -107,7 +107,7 @@ Namespace EcoSun.Win.Fenrevel
                     ' characteristic leaves the mismatched type unchanged and logs nothing.
                     If preUpravy Then
                         Select Case katCharakter
-                            Case eCharakterKarty.Neurceny
+                            Case eCharakterKarty.Skladová
                                 ' Me.dte must be set before a mismatch can occur, because its dtc
                                 ' and dsv are dereferenced here. The log line records row dtd, the
                                 ' original type and the characteristic.
@@ -116,9 +116,9 @@ Namespace EcoSun.Win.Fenrevel
                             Case eCharakterKarty.Komis
                                 Me.dte.dtc.zapisLogovyRiadok($"Na riadku {Me.dtd} pri karte {Me.dte.dsv} sa nezhoduje typ karty {typ} a charakter katalógu {katCharakter}. Typ upravený na ""Komis""")
                                 typ = eTypKarty.Komis
-                            Case eCharakterKarty.Neskladovy
+                            Case eCharakterKarty.Neskladová
                                 Me.dte.dtc.zapisLogovyRiadok($"Na riadku {Me.dtd} pri karte {Me.dte.dsv} sa nezhoduje typ karty {typ} a charakter katalógu {katCharakter}. Typ upravený na ""Neskladová""")
-                                typ = eTypKarty.Neskladova
+                                typ = eTypKarty.Neskladová
                             Case eCharakterKarty.Obal
                                 Me.dte.dtc.zapisLogovyRiadok($"Na riadku {Me.dtd} pri karte {Me.dte.dsv} sa nezhoduje typ karty {typ} a charakter katalógu {katCharakter}. Typ upravený na ""Obal""")
                                 typ = eTypKarty.Obal
@@ -206,37 +206,37 @@ Namespace EcoSun.Win.Fenrevel
             ' With no object, the general imports are listed, and two of them depend on
             ' installation flags.
             If Me.objekt Is Nothing Then
-                MyBase.PridajNovyTypImportu("Colný sadzobník", "COLNYSADZOBNIK", TypExcelImportu.ColnySadzobnik)
-                MyBase.PridajNovyTypImportu("Skladové karty", "SKLADOVEKARTY", TypExcelImportu.SkladoveKarty)
-                MyBase.PridajNovyTypImportu("Katalogové karty", "KATALOGOVEKARTY", TypExcelImportu.KatalogoveKarty)
-                MyBase.PridajNovyTypImportu("Tovarovo-Odberateľské zľavy", "TOVARODBERATELZLAVY", TypExcelImportu.DovozTovarOdberZlavy)
-                MyBase.PridajNovyTypImportu("Zoznam skladov", "SKLADY", TypExcelImportu.Sklady)
-                MyBase.PridajNovyTypImportu("Tovarové skupiny", "TOVAROVESKUPINY", TypExcelImportu.TovSkupin)
-                MyBase.PridajNovyTypImportu("Individuálny cenník", "INDIVIDUALNYCENNIK", TypExcelImportu.DovozIndivCennik)
-                MyBase.PridajNovyTypImportu("Šarže", "SARZE", TypExcelImportu.Sarze)
-                MyBase.PridajNovyTypImportu("Komponenty", "KOMPONENTY", TypExcelImportu.Komponenty)
-                MyBase.PridajNovyTypImportu("Skladové pozície", "SKLADOVEPOZICIE", TypExcelImportu.SkladovePozicie)
-                MyBase.PridajNovyTypImportu("Počiatočné stavy kariet na skladových pozíciách", "SKLADOVEPOZICIEPOCSTAV", TypExcelImportu.SkladovePozicieInvPolozky)
-                MyBase.PridajNovyTypImportu("Saldo dokladov", "SALDODOKLADOV", TypExcelImportu.SaldoDokladov)
-                MyBase.PridajNovyTypImportu("Používatelia", "UZIVATELIA", TypExcelImportu.Uzivatelia)
-                MyBase.PridajNovyTypImportu("Organizácie", "ORGANIZACIE", TypExcelImportu.Organizacie)
-                MyBase.PridajNovyTypImportu("Prevádzky", "PREVADZKY", TypExcelImportu.Prevadzky)
-                MyBase.PridajNovyTypImportu("Osoby", "OSOBY", TypExcelImportu.Osoby)
-                MyBase.PridajNovyTypImportu("Hospodárske strediská", "HospodarskeStredisko", TypExcelImportu.HospodarskeStredisko)
-                MyBase.PridajNovyTypImportu("Definície parametrov", "DefinicieParametrov", TypExcelImportu.DefinicieParametrov)
-                MyBase.PridajNovyTypImportu("Parametre kariet", "ParametreKariet", TypExcelImportu.ParametreKariet)
+                MyBase.PridajNovyTypImportu("Colný sadzobník", "COLNYSADZOBNIK", TypExcelImportu.XlsImportFenrevelColnySadzobnik)
+                MyBase.PridajNovyTypImportu("Skladové karty", "SKLADOVEKARTY", TypExcelImportu.XlsImportKartySkladove)
+                MyBase.PridajNovyTypImportu("Katalogové karty", "KATALOGOVEKARTY", TypExcelImportu.XlsImportKartyKatalogove)
+                MyBase.PridajNovyTypImportu("Tovarovo-Odberateľské zľavy", "TOVARODBERATELZLAVY", TypExcelImportu.XlsImportFenrevelTovarOdberatelZliav)
+                MyBase.PridajNovyTypImportu("Zoznam skladov", "SKLADY", TypExcelImportu.XlsImportSklady)
+                MyBase.PridajNovyTypImportu("Tovarové skupiny", "TOVAROVESKUPINY", TypExcelImportu.XlsImportTovaroveSkupiny)
+                MyBase.PridajNovyTypImportu("Individuálny cenník", "INDIVIDUALNYCENNIK", TypExcelImportu.XlsImportIndividualnyCennik)
+                MyBase.PridajNovyTypImportu("Šarže", "SARZE", TypExcelImportu.XlsImportFenrevelSarze)
+                MyBase.PridajNovyTypImportu("Komponenty", "KOMPONENTY", TypExcelImportu.XlsImportFenrevelKomponenty)
+                MyBase.PridajNovyTypImportu("Skladové pozície", "SKLADOVEPOZICIE", TypExcelImportu.XlsImportFenrevelSkladovePozicie)
+                MyBase.PridajNovyTypImportu("Počiatočné stavy kariet na skladových pozíciách", "SKLADOVEPOZICIEPOCSTAV", TypExcelImportu.XlsImportFenrevelSkladovePoziciePocStav)
+                MyBase.PridajNovyTypImportu("Saldo dokladov", "SALDODOKLADOV", TypExcelImportu.XlsImportSaldoDokladov)
+                MyBase.PridajNovyTypImportu("Používatelia", "UZIVATELIA", TypExcelImportu.XlsImportUzivatelia)
+                MyBase.PridajNovyTypImportu("Organizácie", "ORGANIZACIE", TypExcelImportu.XlsImportOrganizacie)
+                MyBase.PridajNovyTypImportu("Prevádzky", "PREVADZKY", TypExcelImportu.XlsImportPrevadzky)
+                MyBase.PridajNovyTypImportu("Osoby", "OSOBY", TypExcelImportu.XlsImportOsoby)
+                MyBase.PridajNovyTypImportu("Hospodárske strediská", "HospodarskeStredisko", TypExcelImportu.XlsImportHS)
+                MyBase.PridajNovyTypImportu("Definície parametrov", "DefinicieParametrov", TypExcelImportu.XlsImportDefinicieParametrov)
+                MyBase.PridajNovyTypImportu("Parametre kariet", "ParametreKariet", TypExcelImportu.XlsImportParametrovKariet)
                 ' This entry reuses the "ParametreKariet" key of the entry above and differs only
                 ' by its import type.
-                If Me.oAplikaciaWin.AplikaciaData.SpolocneAppData.Tormero Then MyBase.PridajNovyTypImportu("Parametre kariet - Špeciálna úprava Tormero", "ParametreKariet", TypExcelImportu.ParametreKarietTormero)
-                MyBase.PridajNovyTypImportu("Zmeny", "ZMENY", TypExcelImportu.Zmeny)
-                MyBase.PridajNovyTypImportu("Výrobné operácie", "VYROBNEOPERACIE", TypExcelImportu.VyrobneOperacie)
-                MyBase.PridajNovyTypImportu("Výkonové normy", "NORMY", TypExcelImportu.Normy)
-                MyBase.PridajNovyTypImportu("Multi kategórie pre katalóg", "MULTIKATEGORIE", TypExcelImportu.MultiKategorie)
-                MyBase.PridajNovyTypImportu("Vedľajšie merné jednotky", "VedlajsieMJ", TypExcelImportu.VedlajsieMj)
-                MyBase.PridajNovyTypImportu("Odbyt po mesiacoch", "OdbytPoMesiacoch", TypExcelImportu.OdbytPoMesiacoch)
+                If Me.oAplikaciaWin.AplikaciaData.SpolocneAppData.Tormero Then MyBase.PridajNovyTypImportu("Parametre kariet - Špeciálna úprava Tormero", "ParametreKariet", TypExcelImportu.XlsImportParametrovKarietTormero)
+                MyBase.PridajNovyTypImportu("Zmeny", "ZMENY", TypExcelImportu.XlsImportZmeny)
+                MyBase.PridajNovyTypImportu("Výrobné operácie", "VYROBNEOPERACIE", TypExcelImportu.XlsImportVyrobOperacie)
+                MyBase.PridajNovyTypImportu("Výkonové normy", "NORMY", TypExcelImportu.XlsImportNormy)
+                MyBase.PridajNovyTypImportu("Multi kategórie pre katalóg", "MULTIKATEGORIE", TypExcelImportu.XlsImportMultiKategorieKarty)
+                MyBase.PridajNovyTypImportu("Vedľajšie merné jednotky", "VedlajsieMJ", TypExcelImportu.XlsImportVedlajsieMJ)
+                MyBase.PridajNovyTypImportu("Odbyt po mesiacoch", "OdbytPoMesiacoch", TypExcelImportu.XlsImportOdbytuPoMesiacoch)
 
                 If Me.oAplikaciaWin.AplikaciaData.SpolocneAppData.Nortevik Then
-                    MyBase.PridajNovyTypImportu("Artikle", "ARTIKLE", TypExcelImportu.Artikle)
+                    MyBase.PridajNovyTypImportu("Artikle", "ARTIKLE", TypExcelImportu.XlsImportArtikle)
                 End If
             Else
                 ' Select Case compares Type values for equality, so a subclass of a listed type
@@ -245,7 +245,7 @@ Namespace EcoSun.Win.Fenrevel
                 If Not Me.objekt2typ Is Nothing Then objektTyp = Me.objekt2typ
                 Select Case objektTyp
                     Case GetType(tDokladVI)
-                        Me.TypFiltraDokladov = TypExcelImportu.DokladVIpol
+                        Me.TypFiltraDokladov = TypExcelImportu.XlsImportDokladVIPol
                         ' Keys are shared across document types. "DOKLADVEPOL" serves VI, VE, OD
                         ' and CP, and "DOKLADPEPOL" serves PI, PE, OV and CD.
                         MyBase.PridajNovyTypImportu("Položky VI", "DOKLADVEPOL", Me.TypFiltraDokladov)
@@ -255,42 +255,42 @@ Namespace EcoSun.Win.Fenrevel
                         If CType(Me.objekt, tDokladVI).Typ?.TypPohybu?.Kod = 251 Then
                             ' This overwrites DokladVIpol, so for movement code 251 the filter
                             ' follows the second entry.
-                            Me.TypFiltraDokladov = TypExcelImportu.DokladVIpolZameny
-                            MyBase.PridajNovyTypImportu("Položky VI - Zámeny", "DOKLADVIPOLZameny", TypExcelImportu.DokladVIpolZameny)
+                            Me.TypFiltraDokladov = TypExcelImportu.XlsImportDokladVIZamenaPol
+                            MyBase.PridajNovyTypImportu("Položky VI - Zámeny", "DOKLADVIPOLZameny", TypExcelImportu.XlsImportDokladVIZamenaPol)
                         End If
 
                     Case GetType(tDokladPI)
-                        Me.TypFiltraDokladov = TypExcelImportu.DokladPIpol
+                        Me.TypFiltraDokladov = TypExcelImportu.XlsImportDokladPIPol
                         MyBase.PridajNovyTypImportu("Položky PI", "DOKLADPEPOL", Me.TypFiltraDokladov)
                     Case GetType(tDokladVE)
-                        Me.TypFiltraDokladov = TypExcelImportu.DokladVEpol
+                        Me.TypFiltraDokladov = TypExcelImportu.XlsImportDokladVEPol
                         MyBase.PridajNovyTypImportu("Položky VE", "DOKLADVEPOL", Me.TypFiltraDokladov)
                     Case GetType(tDokladPE)
-                        Me.TypFiltraDokladov = TypExcelImportu.DokladPEpol
+                        Me.TypFiltraDokladov = TypExcelImportu.XlsImportDokladPEPol
                         MyBase.PridajNovyTypImportu("Položky PE", "DOKLADPEPOL", Me.TypFiltraDokladov)
                     Case GetType(tDokladOVPFD)
-                        Me.TypFiltraDokladov = TypExcelImportu.DokladOVpol
+                        Me.TypFiltraDokladov = TypExcelImportu.XlsImportDokladOVPol
                         MyBase.PridajNovyTypImportu("Položky OV", "DOKLADPEPOL", Me.TypFiltraDokladov)
                     Case GetType(tDokladODPFV)
-                        Me.TypFiltraDokladov = TypExcelImportu.DokladODpol
+                        Me.TypFiltraDokladov = TypExcelImportu.XlsImportDokladODPol
                         MyBase.PridajNovyTypImportu("Položky OD", "DOKLADVEPOL", Me.TypFiltraDokladov)
                     Case GetType(tDokladCP)
-                        Me.TypFiltraDokladov = TypExcelImportu.DokladCPpol
+                        Me.TypFiltraDokladov = TypExcelImportu.XlsImportDokladCPPol
                         MyBase.PridajNovyTypImportu("Položky CP", "DOKLADVEPOL", Me.TypFiltraDokladov)
                     Case GetType(tDokladCD)
-                        Me.TypFiltraDokladov = TypExcelImportu.DokladCDpol
+                        Me.TypFiltraDokladov = TypExcelImportu.XlsImportDokladCDPol
                         MyBase.PridajNovyTypImportu("Položky CD", "DOKLADPEPOL", Me.TypFiltraDokladov)
                     Case GetType(tDokladInventura)
-                        Me.TypFiltraDokladov = TypExcelImportu.DokladINVpol
+                        Me.TypFiltraDokladov = TypExcelImportu.XlsImportDokladInventuraPol
                         MyBase.PridajNovyTypImportu("Položky inventúry", "DOKLADINVPOL", Me.TypFiltraDokladov)
                     Case GetType(tPolFsSkladovaPozicia)
-                        Me.TypFiltraDokladov = TypExcelImportu.DokladSkladovePozicie
+                        Me.TypFiltraDokladov = TypExcelImportu.XlsImportDokladSkladovePozicie
                         MyBase.PridajNovyTypImportu("Skladové pozície", "DokladSkladovePozicie", Me.TypFiltraDokladov)
                     Case GetType(tKomponentar)
-                        Me.TypFiltraDokladov = TypExcelImportu.Komponenty
+                        Me.TypFiltraDokladov = TypExcelImportu.XlsImportFenrevelKomponenty
                         MyBase.PridajNovyTypImportu("Komponenty", "KOMPONENTY", Me.TypFiltraDokladov)
                     Case GetType(tVykonovaNorma)
-                        Me.TypFiltraDokladov = TypExcelImportu.Normy
+                        Me.TypFiltraDokladov = TypExcelImportu.XlsImportNormy
                         MyBase.PridajNovyTypImportu("Výkonové normy", "NORMY", Me.TypFiltraDokladov)
                 End Select
 

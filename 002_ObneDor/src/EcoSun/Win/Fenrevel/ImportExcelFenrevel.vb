@@ -29,34 +29,34 @@ Namespace EcoSun.Win.Fenrevel
         Public Overrides Sub RozhodniImport(lTypExcelImportu As TypExcelImportu, sposobImportu As eSposobImportu)
             nTypExcelImportu = lTypExcelImportu
             Select Case lTypExcelImportu
-                Case TypExcelImportu.KarticySkladu
+                Case TypExcelImportu.XlsImportKartySkladove
                     ImportXlsKartaSkladova(OpenFileDialog, True, sposobImportu)
 
-                Case TypExcelImportu.ZoznamSkladovychKariet
+                Case TypExcelImportu.XlsImportKartyKatalogove
                     ImportXlsKartaSkladova(OpenFileDialog, False, sposobImportu)
 
-                Case TypExcelImportu.ColnySadzobnik
+                Case TypExcelImportu.XlsImportFenrevelColnySadzobnik
                     ImportXlsColnySadzobnik(OpenFileDialog)
 
-                Case TypExcelImportu.TovarOdberatelZliavy
+                Case TypExcelImportu.XlsImportFenrevelTovarOdberatelZliav
                     ImportXlsTovarOdberatelZliav(OpenFileDialog)
 
-                Case TypExcelImportu.KategorieSkladovychKariet
+                Case TypExcelImportu.XlsImportZmeny
                     ImportXlsZmeny(OpenFileDialog)
 
-                Case TypExcelImportu.OperacieNaTechnologickomPostupe
+                Case TypExcelImportu.XlsImportVyrobOperacie
                     ImportXlsVyrobneOperacie(OpenFileDialog)
 
-                Case TypExcelImportu.Artikle
+                Case TypExcelImportu.XlsImportArtikle
                     ImportXlsArtikle(OpenFileDialog)
 
-                Case TypExcelImportu.Normy
+                Case TypExcelImportu.XlsImportNormy
                     ImportXlsNormy(OpenFileDialog)
 
-                Case TypExcelImportu.Sklady
+                Case TypExcelImportu.XlsImportSklady
                     XlsImportSklady(OpenFileDialog)
 
-                Case TypExcelImportu.Sortimenty
+                Case TypExcelImportu.XlsImportTovaroveSkupiny
                     XlsImportTovaroveSkupiny(OpenFileDialog)
 
                 Case 110, 120, 130, 140, 150, 160, 190
@@ -68,40 +68,40 @@ Namespace EcoSun.Win.Fenrevel
                 Case 170, 180
                     XlsImportPoloziekNaDokladMain(OpenFileDialog, lTypExcelImportu)
 
-                Case TypExcelImportu.DoklSklPoloziek
+                Case TypExcelImportu.XlsImportDokladSkladovePozicie
                     ImportXlsDokladSkladovePozicie(OpenFileDialog)
 
-                Case TypExcelImportu.IndividualnyCennik
+                Case TypExcelImportu.XlsImportIndividualnyCennik
                     ImportXlsIndividualnyCennik(OpenFileDialog)
 
-                Case TypExcelImportu.Sarze
+                Case TypExcelImportu.XlsImportFenrevelSarze
                     XlsImportSarze(OpenFileDialog)
 
-                Case TypExcelImportu.SkladovePozicie
+                Case TypExcelImportu.XlsImportFenrevelSkladovePozicie
                     XlsImportSkladovePozicie(OpenFileDialog)
 
-                Case TypExcelImportu.SkladovaPoziciaPocetneStavy
+                Case TypExcelImportu.XlsImportFenrevelSkladovePoziciePocStav
                     XlsImportSkladovePoziciePocStav(OpenFileDialog)
 
-                Case TypExcelImportu.Komponenty
+                Case TypExcelImportu.XlsImportFenrevelKomponenty
                     XlsImportKomponenty(OpenFileDialog)
 
-                Case TypExcelImportu.KartyMultiKategoria
+                Case TypExcelImportu.XlsImportMultiKategorieKarty
                     ImportXlstMultiKategorieKarty(OpenFileDialog)
 
-                Case TypExcelImportu.HospodarskeStrediska
+                Case TypExcelImportu.XlsImportHS
                     MyBase.ImportXlsHospodarskeStrediska(OpenFileDialog)
 
-                Case TypExcelImportu.OMJ
+                Case TypExcelImportu.XlsImportVedlajsieMJ
                     ImportXlsVedlajsieMJ(OpenFileDialog)
 
-                Case TypExcelImportu.DefinicieParametrov
+                Case TypExcelImportu.XlsImportDefinicieParametrov
                     ImportXlsDefinicieParametrov(OpenFileDialog)
 
-                Case TypExcelImportu.ParametreKariet
+                Case TypExcelImportu.XlsImportParametrovKariet
                     ImportXlsParametreKariet(OpenFileDialog)
 
-                Case TypExcelImportu.ParametreKarietTormero
+                Case TypExcelImportu.XlsImportParametrovKarietTormero
                     ImportXlsParametreKarietTormero(OpenFileDialog)
 
                 Case 73
@@ -347,15 +347,15 @@ Namespace EcoSun.Win.Fenrevel
                     Dim filter As CriteriaOperator
                     If organizacia IsNot Nothing Then
                         If kartaSkupina IsNot Nothing Then
-                            filter = (CriteriaOperator.Parse("TypOdberatela = ? AND Organizacia = ? AND TypZlavy = ? AND KartaSkupina = ? AND CenovaHladina = ?", eTypOdberatela.Organizacia, organizacia.Oid, eTypZlavy.PodlaTovarovejSkupiny, kartaSkupina.Oid, cenovaHladina))
+                            filter = (CriteriaOperator.Parse("TypOdberatela = ? AND Organizacia = ? AND TypZlavy = ? AND KartaSkupina = ? AND CenovaHladina = ?", eTypOdberatela.Organizacia, organizacia.Oid, eTypZlavy.TovarovaSkupina, kartaSkupina.Oid, cenovaHladina))
                         Else
-                            filter = (CriteriaOperator.Parse("TypOdberatela = ? AND Organizacia = ? AND TypZlavy = ? AND Katalog = ? AND CenovaHladina = ?", eTypOdberatela.Organizacia, organizacia.Oid, eTypZlavy.PodlaKatalogu, katalog.Oid, cenovaHladina))
+                            filter = (CriteriaOperator.Parse("TypOdberatela = ? AND Organizacia = ? AND TypZlavy = ? AND Katalog = ? AND CenovaHladina = ?", eTypOdberatela.Organizacia, organizacia.Oid, eTypZlavy.Katalog, katalog.Oid, cenovaHladina))
                         End If
                     Else
                         If kartaSkupina IsNot Nothing Then
-                            filter = (CriteriaOperator.Parse("TypOdberatela = ? AND Skupina = ? AND TypZlavy = ? AND KartaSkupina = ? AND CenovaHladina = ?", eTypOdberatela.SkupinaPartnerovov, skupinaOp.Oid, eTypZlavy.PodlaTovarovejSkupiny, kartaSkupina.Oid, cenovaHladina))
+                            filter = (CriteriaOperator.Parse("TypOdberatela = ? AND Skupina = ? AND TypZlavy = ? AND KartaSkupina = ? AND CenovaHladina = ?", eTypOdberatela.SkupinaOdberatelov, skupinaOp.Oid, eTypZlavy.TovarovaSkupina, kartaSkupina.Oid, cenovaHladina))
                         Else
-                            filter = (CriteriaOperator.Parse("TypOdberatela = ? AND Skupina = ? AND TypZlavy = ? AND Katalog = ? AND CenovaHladina = ?", eTypOdberatela.SkupinaPartnerovov, skupinaOp.Oid, eTypZlavy.PodlaKatalogu, katalog.Oid, cenovaHladina))
+                            filter = (CriteriaOperator.Parse("TypOdberatela = ? AND Skupina = ? AND TypZlavy = ? AND Katalog = ? AND CenovaHladina = ?", eTypOdberatela.SkupinaOdberatelov, skupinaOp.Oid, eTypZlavy.Katalog, katalog.Oid, cenovaHladina))
                         End If
                     End If
 
@@ -370,7 +370,7 @@ Namespace EcoSun.Win.Fenrevel
                         tovarOdberatelZlava.TypOdberatela = eTypOdberatela.Organizacia
                         tovarOdberatelZlava.Organizacia = organizacia
                     ElseIf skupinaOp IsNot Nothing Then
-                        tovarOdberatelZlava.TypOdberatela = eTypOdberatela.SkupinaPartnerovov
+                        tovarOdberatelZlava.TypOdberatela = eTypOdberatela.SkupinaOdberatelov
                         tovarOdberatelZlava.Skupina = skupinaOp
                     End If
 
@@ -378,10 +378,10 @@ Namespace EcoSun.Win.Fenrevel
                     tovarOdberatelZlava.Zlava = percentoZlavy
 
                     If kartaSkupina IsNot Nothing Then
-                        tovarOdberatelZlava.TypZlavy = eTypZlavy.PodlaTovarovejSkupiny
+                        tovarOdberatelZlava.TypZlavy = eTypZlavy.TovarovaSkupina
                         tovarOdberatelZlava.KartaSkupina = kartaSkupina
                     ElseIf katalog IsNot Nothing Then
-                        tovarOdberatelZlava.TypZlavy = eTypZlavy.PodlaKatalogu
+                        tovarOdberatelZlava.TypZlavy = eTypZlavy.Katalog
                         tovarOdberatelZlava.Katalog = katalog
                     End If
                     AplikaciaWin.SplashUpdate(CStr(String.Format("Riadok: {0}", riadok)), "", riadok, False)

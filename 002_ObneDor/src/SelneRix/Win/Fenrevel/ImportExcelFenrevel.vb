@@ -16,11 +16,11 @@ Partial Friend Class ImportExcelFenrevel
         ' are then read and logged, but no item is created (326).
         If TypeOf objekt Is tDokladFS Then
             lItemObj = CType(objekt, tDokladFS)
-            If lTypExcelImportu = TypExcelImportu.import_doklady_fs_vydaj_polozky Or lTypExcelImportu = TypExcelImportu.import_doklady_vydaj_polozky Then
+            If lTypExcelImportu = TypExcelImportu.XlsImportDokladVEPol Or lTypExcelImportu = TypExcelImportu.XlsImportDokladVIPol Then
                 lXmlSekcia = "DOKLADVEPOL"
-            ElseIf lTypExcelImportu = TypExcelImportu.import_doklady_vydaj_polozky_zamena_polozky Then
+            ElseIf lTypExcelImportu = TypExcelImportu.XlsImportDokladVIZamenaPol Then
                 lXmlSekcia = "DOKLADVIPOLZameny"
-            ElseIf lTypExcelImportu = TypExcelImportu.import_doklady_fs_prijem_polozky Or lTypExcelImportu = TypExcelImportu.import_doklady_prijem_polozky Then
+            ElseIf lTypExcelImportu = TypExcelImportu.XlsImportDokladPEPol Or lTypExcelImportu = TypExcelImportu.XlsImportDokladPIPol Then
                 lXmlSekcia = "DOKLADPEPOL"
                 ' For receipt imports, NastavCenyNaKarte runs once on the document before any row
                 ' is read.
@@ -28,21 +28,21 @@ Partial Friend Class ImportExcelFenrevel
             End If
         ElseIf TypeOf objekt Is tDokladOPF Then
             lItemObj = CType(objekt, tDokladOPF)
-            If lTypExcelImportu = TypExcelImportu.import_doklady_opf_vydaj_polozky Then
+            If lTypExcelImportu = TypExcelImportu.XlsImportDokladODPol Then
                 lXmlSekcia = "DOKLADVEPOL"
-            ElseIf lTypExcelImportu = TypExcelImportu.import_doklady_opf_prijem_polozky Then
+            ElseIf lTypExcelImportu = TypExcelImportu.XlsImportDokladOVPol Then
                 lXmlSekcia = "DOKLADPEPOL"
             End If
         ElseIf TypeOf objekt Is tDokladCPCD Then
             lItemObj = CType(objekt, tDokladCPCD)
-            If lTypExcelImportu = TypExcelImportu.import_doklady_cpcd_vydaj_polozky Then
+            If lTypExcelImportu = TypExcelImportu.XlsImportDokladCPPol Then
                 lXmlSekcia = "DOKLADVEPOL"
-            ElseIf lTypExcelImportu = TypExcelImportu.import_doklady_cpcd_prijem_polozky Then
+            ElseIf lTypExcelImportu = TypExcelImportu.XlsImportDokladCDPol Then
                 lXmlSekcia = "DOKLADPEPOL"
             End If
         ElseIf TypeOf objekt Is tDokladInventura Then
             lItemObj = CType(objekt, tDokladInventura)
-            If lTypExcelImportu = TypExcelImportu.import_doklady_inventura_polozky Then lXmlSekcia = "DOKLADINVPOL"
+            If lTypExcelImportu = TypExcelImportu.XlsImportDokladInventuraPol Then lXmlSekcia = "DOKLADINVPOL"
         End If
         Dim lPocetVypocet As Integer
         Dim lCisloKarty, lEan, lPopis, lNazov, lSkladPozicia, lKusyVydaj, lKusyPrijem, lNajdeneMnozstvo, lCenaBez_, lCenaSDPH_,
@@ -88,7 +88,7 @@ Partial Friend Class ImportExcelFenrevel
             lDatumVyroby = GetNodeValue(xDoc, lXMLStlpce, "DatumVyroby")
             lOtazka = True
             lDatumExpedicie = GetNodeValue(xDoc, lXMLStlpce, "DatumExpedicie")
-            If lTypExcelImportu = TypExcelImportu.import_doklady_vydaj_polozky_zamena_polozky Then
+            If lTypExcelImportu = TypExcelImportu.XlsImportDokladVIZamenaPol Then
                 lStlpecCisloProti = GetNodeValue(xDoc, lXMLStlpce, "CisloKartyProti")
                 lStlpecSkladProti = GetNodeValue(xDoc, lXMLStlpce, "SkladProti")
                 lStlpecMJProti = GetNodeValue(xDoc, lXMLStlpce, "MJProti")
@@ -153,7 +153,7 @@ Partial Friend Class ImportExcelFenrevel
                     ' reused.
                     lItemKartaZaznam = Nothing
                     lCurrPolId = String.Empty
-                    If lTypExcelImportu = TypExcelImportu.import_doklady_vydaj_polozky_zamena_polozky Then
+                    If lTypExcelImportu = TypExcelImportu.XlsImportDokladVIZamenaPol Then
                         lProtiMeno = GetCellValue(sheet, i, lStlpecCisloProti) 'cislo karty
                         lSkladCisloProti = GetCellValue(sheet, i, lStlpecSkladProti)
                         lstrMjProti = GetCellValue(sheet, i, lStlpecMJProti)
@@ -256,7 +256,7 @@ Partial Friend Class ImportExcelFenrevel
                     End If
                     ' The counter card is looked up by card number in the counter warehouse, and
                     ' only when both the counter-card and counter-unit columns are configured.
-                    If lTypExcelImportu = TypExcelImportu.import_doklady_vydaj_polozky_zamena_polozky Then
+                    If lTypExcelImportu = TypExcelImportu.XlsImportDokladVIZamenaPol Then
                         If lStlpecCisloProti.IsNotEmpty AndAlso lStlpecMJProti.IsNotEmpty Then
                             criteria = CriteriaOperator.Parse("Katalog.Cislo = ? and Sklad.Cislo = ?", lProtiMeno, lSkladCisloProti)
                             lItemKartaProti = lItemUoWLogSpec.FindObject(Of tKarta)(criteria)
@@ -274,10 +274,10 @@ Partial Friend Class ImportExcelFenrevel
                     If lCisloKartyStr.IsEmpty And lSkladCislo.IsEmpty Or lEanKod.IsEmpty And lSkladCislo.IsEmpty Or lKatCislo_Str.IsEmpty And lSkladCislo.IsEmpty Then
                         'POS - Ak nie je vyplneny EAN aj ked su vyplnene ine hodnoty napr.: Cislo Karty, posunie sa hned na dalsi pohyb dokladu
                         'VPO – Ak nie je vyplneny EAN, alebo kat.cislo predajcu aj ked  je vyplnene Cislo Karty, posunie sa hned na dalsi pohyb dokladu a neattachuje sa
-                        If lTypExcelImportu = TypExcelImportu.import_doklady_cpcd_vydaj_polozky AndAlso lItemKartaZaznam Is Nothing AndAlso lKatCislo_Str.IsEmpty AndAlso lPopisStr.IsNotEmpty Then
+                        If lTypExcelImportu = TypExcelImportu.XlsImportDokladCPPol AndAlso lItemKartaZaznam Is Nothing AndAlso lKatCislo_Str.IsEmpty AndAlso lPopisStr.IsNotEmpty Then
                             'attachovanie podla Eanu
                             lImportPodlaEAN = True
-                        ElseIf lTypExcelImportu = TypExcelImportu.import_doklady_cpcd_vydaj_polozky AndAlso lItemKartaZaznam Is Nothing AndAlso lKatCislo_Str.IsNotEmpty Then
+                        ElseIf lTypExcelImportu = TypExcelImportu.XlsImportDokladCPPol AndAlso lItemKartaZaznam Is Nothing AndAlso lKatCislo_Str.IsNotEmpty Then
                             ' The catalogue-number cell is matched against tKatalog.Cislo here. If
                             ' no catalogue is found, the row is skipped without a log line.
                             lImportPodlaKatCislaPredajcu = True
@@ -295,7 +295,7 @@ Partial Friend Class ImportExcelFenrevel
                     If lItemKartaZaznam Is Nothing AndAlso lImportPodlaEAN = False AndAlso lImportPodlaKatCislaPredajcu = False Then 'POS
                         lZapisChybovyDialog = $"Záznam {i} - nenašla sa karta číslo '{lCisloKartyStr}', alebo EAN '{lEanKod}', alebo katalógové číslo '{lKatCislo_Str}' v sklade '{lSkladCislo}'!"
                         zapisLogovyRiadok("&C" & lZapisChybovyDialog)
-                    ElseIf lTypExcelImportu = TypExcelImportu.import_doklady_vydaj_polozky_zamena_polozky AndAlso lItemKartaProti Is Nothing Then
+                    ElseIf lTypExcelImportu = TypExcelImportu.XlsImportDokladVIZamenaPol AndAlso lItemKartaProti Is Nothing Then
                         lZapisChybovyDialog = String.Format("Záznam {0} - nenašla sa karta číslo '{1}' v sklade '{2}'!", i, lProtiMeno, lSkladCisloProti)
                         zapisLogovyRiadok("&C" & lZapisChybovyDialog)
                     Else
@@ -343,7 +343,7 @@ Partial Friend Class ImportExcelFenrevel
                         If Not lKusyVydaj.IsEmpty Then
                             Dim lStrLpoV As String = GetCellValue(sheet, i, lKusyVydaj)
                             lPocetVydaneho = GetCDec(lStrLpoV)
-                            If lTypExcelImportu = TypExcelImportu.import_doklady_vydaj_polozky_zamena_polozky AndAlso Not lStlpecKusyPrijemProti.IsEmpty Then
+                            If lTypExcelImportu = TypExcelImportu.XlsImportDokladVIZamenaPol AndAlso Not lStlpecKusyPrijemProti.IsEmpty Then
                                 lKusyPrijemProtiStr = GetCellValue(sheet, i, lStlpecKusyPrijemProti)
                                 lPocetPrijemProti = GetCDec(lKusyPrijemProtiStr)
                             End If
@@ -428,7 +428,7 @@ Partial Friend Class ImportExcelFenrevel
                             End If
                             ' Replacement import works only with FS items, with the counter card's
                             ' quantity and unit kept on the same item.
-                            If lTypExcelImportu = TypExcelImportu.import_doklady_vydaj_polozky_zamena_polozky Then
+                            If lTypExcelImportu = TypExcelImportu.XlsImportDokladVIZamenaPol Then
                                 CType(lItemUpol, tPolFS).SkladKartaProti = lItemKartaProti
                                 CType(lItemUpol, tPolFS).PrijemProti = lPocetPrijemProti
                                 CType(lItemUpol, tPolFS).Prijem_mjProti = lPocetPrijemProti
@@ -443,7 +443,7 @@ Partial Friend Class ImportExcelFenrevel
                                 CType(lItemUpol, tPolFS).MJProti = lItemMJProti
                                 If lstrMj.IsNotEmpty AndAlso CType(lItemUpol, tPolFS).MJProti.Kod <> lstrMj Then
                                     Dim lMJPVProti As tMjPV = Nothing
-                                    lMJPVProti = lItemUpol.SkladKarta.Katalog.VsetkyMJ.Select(Function(m) m).Where(Function(m) m.Kod = lstrMj).FirstOrDefault
+                                    lMJPVProti = lItemUpol.SkladKarta.Katalog.VsetkyMJ.Select(Function(m) m).Where(Function(m) m.MJ?.Kod = lstrMj).FirstOrDefault
                                     If lMJPVProti Is Nothing Then
                                         lZapisChybovyDialog = $"Záznam {i} - Exportovaná MJProti sa nezhoduje s hlavnou MJ ani s žiadnou s vedľajších MJ na karte {CType(lItemUpol, tPolFS).Katalog.Cislo}."
                                         zapisLogovyRiadok("&C" & lZapisChybovyDialog)
@@ -482,7 +482,7 @@ Partial Friend Class ImportExcelFenrevel
                                     ' deleted like at 365.
                                     If lItemUpol.MJ.Kod <> lstrMj Then
                                         Dim lMJPV As tMjPV = Nothing
-                                        lMJPV = lItemUpol.SkladKarta.Katalog.VsetkyMJ.Select(Function(m) m).Where(Function(m) m.Kod = lstrMj).FirstOrDefault
+                                        lMJPV = lItemUpol.SkladKarta.Katalog.VsetkyMJ.Select(Function(m) m).Where(Function(m) m.MJ?.Kod = lstrMj).FirstOrDefault
                                         If lMJPV Is Nothing Then
                                             lZapisChybovyDialog = $"Záznam {i} - Exportovaná MJ sa nezhoduje s hlavnou MJ ani s žiadnou s vedľajších MJ na karte {lItemUpol.Katalog.Cislo}."
                                             zapisLogovyRiadok("&C" & lZapisChybovyDialog)
@@ -507,12 +507,12 @@ Partial Friend Class ImportExcelFenrevel
                                 If lstrMj.IsEmpty Then lstrMj = "ks"
                                 Dim lIenMJ As tMJ = New XPQuery(Of tMJ)(lItemUoWLogSpec).Where(Function(x) x.Kod = lstrMj).FirstOrDefault
                                 lItemUpol.MJ = lIenMJ
-                                lItemUpol.DphSadzba = lItemUoWLogSpec.Query(Of tDphSadzba)().OrderByDescending(Function(s) s.PlatnostDo).Where(Function(s) s.TypDph = eTypDph.zakladna).Select(Function(s) s).FirstOrDefault
+                                lItemUpol.DphSadzba = lItemUoWLogSpec.Query(Of tDphSadzba)().OrderByDescending(Function(s) s.PlatnostDo).Where(Function(s) s.TypDph = eDphTyp.Základná).Select(Function(s) s).FirstOrDefault
                             ElseIf lImportPodlaKatCislaPredajcu Then
                                 ' When attaching by the seller's catalogue number, the unit is
                                 ' matched against the attached catalogue's units. If there is no
                                 ' match, its main unit is used and MJPV stays Nothing.
-                                Dim lRovnakeMJ As tMjPV = lImportNakatKatAttach.VsetkyMJ.Select(Function(m) m).Where(Function(m) m.Kod = lstrMj).FirstOrDefault
+                                Dim lRovnakeMJ As tMjPV = lImportNakatKatAttach.VsetkyMJ.Select(Function(m) m).Where(Function(m) m.MJ?.Kod = lstrMj).FirstOrDefault
                                 Dim lImportovanaMJ As tMJ
                                 If lRovnakeMJ Is Nothing Then
                                     lImportovanaMJ = lItemUpol.Katalog.MJ
@@ -554,7 +554,7 @@ Partial Friend Class ImportExcelFenrevel
                             lItemUpol.PrepocetHmotnostiObjemu()
                             'generovanie obalovych sad
                             If Not lImportPodlaKatCislaPredajcu AndAlso Not lImportPodlaEAN AndAlso lItemUpol.SkladKarta.Neskladova Then
-                                If lItemUpol.SkladKarta.Typ = eTypKarty.Saa Then
+                                If lItemUpol.SkladKarta.Typ = eTypKarty.Sada Then
                                     If CType(lItemObj, tDokladFenrevelShop).TpohVydaj Then
                                         If Not lItemUpol.GenerujSady() Then
                                             zapisLogovyRiadok("&C" & String.Format("Záznam {0} - {1}", i, lItemUpol.TxtChybajuObaly))
@@ -569,7 +569,7 @@ Partial Friend Class ImportExcelFenrevel
 
                             ' A storage position that does not exist yet is created by name, and
                             ' it takes the item's issue quantity in the item's unit.
-                            If lTypExcelImportu = TypExcelImportu.import_doklady_vydaj_polozky_zamena_polozky Then
+                            If lTypExcelImportu = TypExcelImportu.XlsImportDokladVIZamenaPol Then
                                 If lSkladovaPoziciaStr.IsNotEmpty Then
                                     Dim lSkladovaPozicia As tSkladovaPozicia = New XPQuery(Of tSkladovaPozicia)(lItemUoWLogSpec).Where(Function(m) m.Nazov = lSkladovaPoziciaStr).FirstOrDefault
                                     If lSkladovaPozicia Is Nothing Then
@@ -669,7 +669,7 @@ Partial Friend Class ImportExcelFenrevel
                     ' level. Receipts use the purchase level and everything else uses the sale
                     ' level.
                     If String.IsNullOrEmpty(lCenaBez_) AndAlso String.IsNullOrEmpty(lCenaSDPH_) AndAlso String.IsNullOrEmpty(lCmCenaBez_) AndAlso String.IsNullOrEmpty(lCmCenaSDPH_) Then
-                        lItemObj.AktualizujCenyPoloziek(If(CType(lItemObj, tDokladFenrevelShop).TpohPrijem, eCenoveHladiny.nakupna, eCenoveHladiny.predajna), Nothing)
+                        lItemObj.AktualizujCenyPoloziek(If(CType(lItemObj, tDokladFenrevelShop).TpohPrijem, eCenoveHladiny.Nákupná_cena, eCenoveHladiny.Žiadna_cena), Nothing)
                     End If
                 End If
             End If
