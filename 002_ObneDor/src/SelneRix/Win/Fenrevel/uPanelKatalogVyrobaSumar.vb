@@ -160,7 +160,7 @@ Public Class uPanelKatalogVyrobaSumar
     Private Sub InicializaciaData()
         CenaNaKarte = New CenyNaKarte(False)
         CenaNaKarte.ZaDatum = Now
-        CenaNaKarte.CenaVypocet = eDphVypocet.NeVstupujeDoVypoctu
+        CenaNaKarte.CenaVypocet = eDphVypocet.Nepočítať
         Uow.PomocnyObjekt = CenaNaKarte
         CenaNaKarte.PripravPoliaPreCenuKarty(Uow)
 
