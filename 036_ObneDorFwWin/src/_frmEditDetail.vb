@@ -400,7 +400,8 @@ Public Class _frmEditDetail
     Public Sub BindXpoLookup(ByVal ctrl As LookUpEditBase, ByVal zobrazit As String, ByVal zdrojDat As Object, ByVal vlastnost As String, ByVal ParamArray stlpce As String())
         If zdrojDat IsNot Nothing Then ctrl.Properties.DataSource = zdrojDat
         ctrl.Properties.DisplayMember = zobrazit
-        ctrl.Properties.ValueMember = If(vlastnost.EndsWith("!"), "", zobrazit)
+        ' No member (the argument left out): an unbound lookup whose value is the chosen row itself.
+        ctrl.Properties.ValueMember = If(vlastnost Is Nothing OrElse vlastnost.EndsWith("!"), "", zobrazit)
         If TypeOf ctrl.Properties Is DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit AndAlso stlpce IsNot Nothing Then
             Dim p = CType(ctrl.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
             p.Columns.Clear()
@@ -408,7 +409,7 @@ Public Class _frmEditDetail
                 p.Columns.Add(New DevExpress.XtraEditors.Controls.LookUpColumnInfo(s))
             Next
         End If
-        Naviaz(ctrl, "EditValue", vlastnost)
+        If vlastnost IsNot Nothing Then Naviaz(ctrl, "EditValue", vlastnost)
     End Sub
 
     Public Sub BindXpoToGridLookup(ByVal ctrl As LookUpEditBase, ByVal zobrazit As String, ByVal zdrojDat As Object, ByVal vlastnost As String, ByVal stlpce As String())

@@ -452,6 +452,8 @@ Public Enum eCenaKomponentu 'Fenrevel_TovarKomp POLE CenaTriedy
     <Description("Skladová")> Skladová = 20
     <Description("Kalkulačná")> Kalkulačná = 30
     <Description("Nákupná cena s ON")> Nákupná_cena_s_ON = 40
+    ' s14g002j: the other data version's price kind 002's EditKartaKomponent offers for raw materials and external services
+    <Browsable(False)> <Description("Ambulantná cena")> AmbulantnaCena = 70
 End Enum
 
 ''' <summary>

@@ -1165,6 +1165,9 @@ Public Enum eTypKarty
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> RegistrovanyTovar = 40
     <System.ComponentModel.Browsable(False)> Komodita = 41
+    ' s14g002j: card kinds of the other data version 002's EditKartaKomponent names (the ambulant price is offered for them)
+    <System.ComponentModel.Browsable(False)> Surovina = 70
+    <System.ComponentModel.Browsable(False)> ExterneSluzby = 71
 End Enum
 
 Public Enum eTypMJ

@@ -271,7 +271,7 @@ Partial Public Class EditKartaKomponent
         End If
         ' A stored nonzero fixed price forces the fixed-price type. It runs before NastavCeny so
         ' the form opens with the fixed-price field enabled.
-        If EditKomponent.CenaPevna <> 0 Then EditKomponent.AkaCena = eCenaKomponentu.PevnaCena
+        If EditKomponent.CenaPevna <> 0 Then EditKomponent.AkaCena = eCenaKomponentu.Pevná
 
         If EditMod = EditMod.EditSingleNoCommit Then
             ' The component chosen when the dialog opened is kept. Saving compares the current one
@@ -310,9 +310,9 @@ Partial Public Class EditKartaKomponent
         ' The ambulant price is offered only for raw materials and external services. It starts
         ' disabled when the combo is set up.
         If EditKomponent.Komponent?.Typ = eTypKarty.Surovina OrElse EditKomponent.Komponent?.Typ = eTypKarty.ExterneSluzby Then
-            BICBAkaCena.NastavEnabledItem(eCenaKomponentu.AmbulantnaCena)
+            BICBAkaCena.NastavEnabledItem({eCenaKomponentu.AmbulantnaCena})
         Else
-            BICBAkaCena.NastavDisabledItem(eCenaKomponentu.AmbulantnaCena)
+            BICBAkaCena.NastavDisabledItem({eCenaKomponentu.AmbulantnaCena})
         End If
         NastavRezijnu()
         NastavReadOnlyKalkulacieJedalPodlaMJ()
@@ -351,7 +351,7 @@ Partial Public Class EditKartaKomponent
 
     Private Sub NastavCeny()
         EditKomponent.AkaCena = CInt(BICBAkaCena.EditValue)
-        If EditKomponent.AkaCena = eCenaKomponentu.PevnaCena Then
+        If EditKomponent.AkaCena = eCenaKomponentu.Pevná Then
             BCalcEditCenaCennikova.Enabled = False
             BCalcEditPevnaCena.Enabled = True
             LayoutControlItemPevnaCena.ContentVisible = True
@@ -376,7 +376,7 @@ Partial Public Class EditKartaKomponent
             EditKomponent.Komponent.ParametrePreCeny.SkladNeviazany = EditKomponent.CenyNaKarte.SkladNeviazany
             EditKomponent.CenyNaKarte = EditKomponent.Komponent.ParametrePreCeny
         End If
-        EditKomponent.CenyNaKarte.CenaVypocet = eDphVypocet.Vypocitat
+        EditKomponent.CenyNaKarte.CenaVypocet = eDphVypocet.Zdola
         ' The price level comes from AkaCena, so callers set AkaCena first, as NastavCeny does.
         EditKomponent.CenyNaKarte.CenovaHladina = EditKomponent.AkaCena
         EditKomponent.CenyNaKarte.PripravPoliaPreCenuKarty(EditUnitOfWork)
@@ -384,7 +384,7 @@ Partial Public Class EditKartaKomponent
 
     Private Sub OdstranCenoveHladiny(lVydavatZaCenu As Fw.Win.bImageComboBoxEdit)
         parOasis.odstranNePouzivaneCeny(lVydavatZaCenu, NastaveniaOasis)
-        BICBAkaCena.NastavDisabledItem(eCenaKomponentu.AmbulantnaCena)
+        BICBAkaCena.NastavDisabledItem({eCenaKomponentu.AmbulantnaCena})
     End Sub
 
     Private Sub BLayoutControlMain_LayoutUpgrade(sender As Object, e As LayoutUpgradeEventArgs) Handles BLayoutControlMain.LayoutUpgrade

@@ -125,7 +125,7 @@ Public Class EditKomponentAlternativa
         Dim s As New DevExpress.Xpo.SortingCollection
         s.Add(New DevExpress.Xpo.SortProperty("Cislo", DevExpress.Xpo.DB.SortingDirection.Ascending))
         xpcSklad.Sorting = s
-        Me.BindXpoLookup(Me.pbLookUpEditXpcSklad, "CisloNazov", xpcSklad, , {"CisloNazov"})
+        Me.BindXpoLookup(Me.pbLookUpEditXpcSklad, "CisloNazov", xpcSklad, Nothing, {"CisloNazov"})
         pbLookUpEditXpcSklad.HodnotaAutomatickyPamatat = True
         InitPanels()
 

@@ -41,7 +41,7 @@ Public Class GridKatalogKomponenty
 
             ' With no filter given, list only cards whose Typ is Komponenta or Programovacka; the
             ' two placeholders take those values in order.
-            akePodmienky = (CriteriaOperator.Parse(String.Format(" ({0} = ? or {1} = ?)", "Typ", "Typ"), eTypKarty.Komponenta, eTypKarty.Programovacka))
+            akePodmienky = (CriteriaOperator.Parse(String.Format(" ({0} = ? or {1} = ?)", "Typ", "Typ"), eTypKarty.Sada, eTypKarty.Výrobok))
         End If
         GridFormParam.Criteria = akePodmienky
         Dim ds As New XPServerCollectionSourceSun(uow, GetType(tKarta))

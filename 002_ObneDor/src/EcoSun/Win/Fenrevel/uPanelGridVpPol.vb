@@ -23,7 +23,7 @@ Public Class uPanelGridVpPol
     ' The parsed expression text is both the condition and the lookup key; a condition is added
     ' only when UzJeConditionExpresion returns False for it, so repeated SetRowStyle calls do not
     ' stack duplicates.
-    sExpresion = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "DostatokKomponentov"), tVyrobnyPrikazPol.eDostatok.Nedostatok).ToString
+    sExpresion = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "DostatokKomponentov"), tVyrobnyPrikazPol.eDostatok.Nie).ToString
     If UzJeConditionExpresion(sExpresion) = False Then
       Dim FormatCond As New bStyleFormatConditionStatic
       ' High priority lets this back color override other appearances on the cell.
@@ -38,7 +38,7 @@ Public Class uPanelGridVpPol
       GridView.FormatConditions.Add(FormatCond)
     End If
 
-    sExpresion = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "DostatokKomponentov"), tVyrobnyPrikazPol.eDostatok.Dostatok).ToString
+    sExpresion = DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format(" {0} = ? ", "DostatokKomponentov"), tVyrobnyPrikazPol.eDostatok.Áno).ToString
     If UzJeConditionExpresion(sExpresion) = False Then
       Dim FormatCond As New bStyleFormatConditionStatic
       FormatCond.Appearance.Options.HighPriority = True
@@ -80,9 +80,9 @@ Public Class uPanelGridVpPol
       Dim komponentaMnozstvo As Decimal = komp.Mnozstvo * pol.ZostavaVyrobit
       If komp.FixneMnozstvo Then komponentaMnozstvo = komp.Mnozstvo
 
-      If komponentaMnozstvo > komp.Komponent.Stav Then Return tVyrobnyPrikazPol.eDostatok.Nedostatok
+      If komponentaMnozstvo > komp.Komponent.Stav Then Return tVyrobnyPrikazPol.eDostatok.Nie
     Next
-    Return tVyrobnyPrikazPol.eDostatok.Dostatok
+    Return tVyrobnyPrikazPol.eDostatok.Áno
   End Function
 
 End Class

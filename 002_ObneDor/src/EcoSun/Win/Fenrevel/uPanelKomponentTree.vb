@@ -91,7 +91,7 @@ Public Class uPanelKomponentTree
         ' are overwritten per card during the build.
         _lParametrePreCeny = New CenyNaKarte(False)
         _lParametrePreCeny.ZaDatum = Now
-        _lParametrePreCeny.CenaVypocet = eDphVypocet.Vypnutý
+        _lParametrePreCeny.CenaVypocet = eDphVypocet.Nepočítať
         uow.PomocnyObjekt = _lParametrePreCeny
 
         focusedNode = Nothing
@@ -153,7 +153,7 @@ Public Class uPanelKomponentTree
             End If
         End If
 
-        If _Karta.Typ = eTypKarty.KOMOD Then
+        If _Karta.Typ = eTypKarty.Sada Then
             KomponentNode.StateImageIndex = 1
         ElseIf _Karta.Typ = eTypKarty.VÝROBOK Then
             KomponentNode.StateImageIndex = 2
@@ -175,7 +175,7 @@ Public Class uPanelKomponentTree
         Else
             ' Children are added only when the card's own list is not empty. Otherwise _cena stays
             ' 0.
-            If _Karta.Typ = eTypKarty.KOMOD Or _Karta.Typ = eTypKarty.VÝROBOK Then
+            If _Karta.Typ = eTypKarty.Sada Or _Karta.Typ = eTypKarty.VÝROBOK Then
                 If _Karta.Komponenty.Count > 0 Then
                     _cena = AddNodeKomponenty(KomponentNode, _Karta, _komponent)
                 End If
@@ -183,7 +183,7 @@ Public Class uPanelKomponentTree
                     PocetKusov = _komponent.Mnozstvo
                     AkaCena = _komponent.AkaCena
                 Else
-                    AkaCena = eCenaKomponentu.KompCeny
+                    AkaCena = eCenaKomponentu.Kalkulačná
                     PocetKusov = 1
                 End If
 
@@ -199,7 +199,7 @@ Public Class uPanelKomponentTree
                     PocetKusov = _komponent.Mnozstvo
                     _cena = _komponent.Cena
                 Else
-                    AkaCena = eCenaKomponentu.KompCeny
+                    AkaCena = eCenaKomponentu.Kalkulačná
                 End If
 
             End If
@@ -333,7 +333,7 @@ Public Class uPanelKomponentTree
                 menu.Items.Add(ImageDXMenuItem)
 
                 ' The nested tree item is offered only for assemblies that have components.
-                If (nodus.Komponent.Typ = eTypKarty.KOMOD Or nodus.Komponent.Typ = eTypKarty.VÝROBOK) And nodus.Komponent.Komponenty.Count > 0 Then
+                If (nodus.Komponent.Typ = eTypKarty.Sada Or nodus.Komponent.Typ = eTypKarty.VÝROBOK) And nodus.Komponent.Komponenty.Count > 0 Then
                     ImageDXMenuItem = New DevExpress.Utils.Menu.DXMenuItem("Ukázať komponentárový strom", AddressOf ZbalTree)
                     ImageDXMenuItem.Tag = eTreeMenu.UkazKompStrom
                     ImageDXMenuItem.Image = My.Resources.TreeView
