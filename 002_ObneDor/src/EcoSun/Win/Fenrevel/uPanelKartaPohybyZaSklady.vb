@@ -376,10 +376,10 @@ Public Class uPanelKartaPohybyZaSklady
             ' For all warehouses or the fixed Oid, every warehouse's opening row of the first year
             ' is summed. Otherwise only the first such row is used.
             If tentoSkladSubory Then
-                PrijemZPociatocnehoStavu = (From d In zoznam Where d.Datum.Year = lRokPrveho AndAlso d.Tpoh = eTpoh.PocStav
+                PrijemZPociatocnehoStavu = (From d In zoznam Where d.Datum.Year = lRokPrveho AndAlso d.MovementKind = eTpoh.PS
                                                 Select d.Prijem_mj).Sum
             Else
-                Dim obj = (From d In zoznam Where d.Datum.Year = lRokPrveho AndAlso d.Tpoh = eTpoh.PocStav
+                Dim obj = (From d In zoznam Where d.Datum.Year = lRokPrveho AndAlso d.MovementKind = eTpoh.PS
                                                 Select d).FirstOrDefault
                 If obj IsNot Nothing Then
                     PrijemZPociatocnehoStavu = obj.Prijem_mj
@@ -387,9 +387,9 @@ Public Class uPanelKartaPohybyZaSklady
             End If
 
 
-            SumaPrijem = (From d In zoznam Where d.Tpoh <> eTpoh.PocStav AndAlso d.Tpoh <> 0 Select d.Prijem_mj).Sum + PrijemZPociatocnehoStavu
+            SumaPrijem = (From d In zoznam Where d.MovementKind <> eTpoh.PS AndAlso d.MovementKind <> 0 Select d.Prijem_mj).Sum + PrijemZPociatocnehoStavu
 
-            SumaVydaj = (From d In zoznam Where d.Tpoh <> eTpoh.PocStav AndAlso d.Tpoh <> 0 Select d.Vydaj_mj).Sum
+            SumaVydaj = (From d In zoznam Where d.MovementKind <> eTpoh.PS AndAlso d.MovementKind <> 0 Select d.OutgoingUnits).Sum
 
         End If
     End Sub
@@ -425,8 +425,8 @@ Public Class uPanelKartaPohybyZaSklady
         Dim lGridView As bGridView = sender
         Dim row = lGridView.GetRow(e.RowHandle)
         If row IsNot Nothing Then
-            Select Case CType(row, tPohybyZaSklady).Tpoh
-                Case eTpoh.PocStav, eTpoh.PredchoziObdobi
+            Select Case CType(row, tPohybyZaSklady).MovementKind
+                Case eTpoh.PS, eTpoh.PredchoziObdobi
                     e.Appearance.BackColor = Color.LightGray
                     e.HighPriority = True
             End Select

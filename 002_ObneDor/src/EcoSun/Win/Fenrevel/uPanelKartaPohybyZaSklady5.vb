@@ -297,7 +297,7 @@ Public Class uPanelKartaPohybyZaSklady5
 
         If vvv IsNot Nothing Then
             Dim prow As tPohybyZaSklady = CType(vvv, tPohybyZaSklady)
-            If prow.Tpoh = eTpoh.Prevod Then
+            If prow.MovementKind = eTpoh.Prevod Then
                 e.Appearance.BackColor = System.Drawing.Color.LightGray
                 e.HighPriority = True
             End If

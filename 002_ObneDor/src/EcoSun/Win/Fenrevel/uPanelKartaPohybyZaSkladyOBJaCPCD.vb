@@ -406,7 +406,7 @@ Public Class uPanelKartaPohybyZaSkladyOBJaCPCD
     Private Sub GridView1_RowStyle(sender As Object, e As RowStyleEventArgs) Handles GridView.RowStyle
         Dim view As bGridView = sender
         Dim row = view.GetRow(e.RowHandle)
-        If row IsNot Nothing AndAlso CType(row, tPohybyZaSklady).Tpoh = eTpoh.Predaj Then
+        If row IsNot Nothing AndAlso CType(row, tPohybyZaSklady).MovementKind = eTpoh.Predaj Then
             e.Appearance.BackColor = Color.LightGray
             e.HighPriority = True
         End If

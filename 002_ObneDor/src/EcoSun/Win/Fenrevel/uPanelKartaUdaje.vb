@@ -437,8 +437,8 @@ Public Class uPanelKartaUdaje
             Else
 
                 If lKarta.Sklad.Neviazany Then
-                    CenaNakupBezDbh = lKarta.CenaNakupBezDphNeviazana
-                    CenaNakupBezDbhON = lKarta.CenaNakupBezDphOnNeviazana
+                    CenaNakupBezDbh = lKarta.CenaNakupBezDph
+                    CenaNakupBezDbhON = lKarta.CenaNakupBezDphOn
                 Else
                     CenaNakupBezDbh = lKarta.Katalog.CenaNakupBezDph
                     CenaNakupBezDbhON = lKarta.Katalog.CenaNakupBezDphOn
