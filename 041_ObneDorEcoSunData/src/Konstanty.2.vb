@@ -1318,4 +1318,8 @@ Public Enum eTpoh
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("obNakup")> obNakup = 936
     ' s13g021c: the closing-balance row of the stock movements list (021 PohybyZaSkladyHelper; its opening row is PS)
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("PoK")> PoK = 937
+    ' s14g002j: row kinds of the other data version 002's card movement panels (uPanelKartaPohybyZaSklady*) shade
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Prevod")> Prevod = 950
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Predaj")> Predaj = 951
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("PredchoziObdobi")> PredchoziObdobi = 952
 End Enum

@@ -66,7 +66,8 @@ namespace DevExpress.XtraBars
         public DefaultBoolean AllowStubGlyph { get; set; }
         public Image ImageUri2 { get; set; }
     }
-    public partial class BarItemAppearances : BaseAppearanceCollection
+    public partial class BarItemAppearances : StateAppearances { }
+    public partial class StateAppearances : BaseAppearanceCollection
     {
         public AppearanceObject Normal => Get("Normal");
         public AppearanceObject Hovered => Get("Hovered");

@@ -94,7 +94,7 @@ Public Class uPanelKartaPohybyZaSklady5
 
         ' Opens the panel on its own unit of work for the current application year.
         Uow = New UnitOfWorkEcoSun(Me.appWin.AplikaciaData)
-        Uow.ParamObjekt = New ParametreObdobiaPreUow(Me.appWin.AplikaciaData.ROT.Obdobie, ROTVyberTyp.AplikačnýRok)
+        Uow.ParamObjekt = New ParametreObdobiaPreUow(Me.appWin.AplikaciaData.ROT.Obdobie, 12)
 
         DC_Postfix = "KPZS"
         TypLayout = "KPZS"

@@ -151,7 +151,7 @@ Public Class uPanelKartaPohybyZaSkladyOBJaCPCD
             Dim cpcdHelper = New PohybyZaSkladyHelper(CType(Uow, UnitOfWorkEcoSun))
 
             Dim lSklad = CType(Me.BarEditItemSklad.EditValue, ListSklad).Oid
-            Dim cusrPristupPolozky = ADE.AplikaciaDataEcoSun.AktualnyUzivatel.PristupAgendyCZV("OasisPolozkyCennikov")
+            Dim cusrPristupPolozky = ADE.AplikaciaDataEcoSun.AktualnyUzivatel.PristupAgendyCZV("OasisPolozkyCennikov", eOpravnenieAgendaCo.Citanie)
             Dim sklPolFilter = DajOpravneniePoloziekPohybov(cusrPristupPolozky, "[DokladCPCD]")
 
             Dim lPolCPCDCollection As XPCollectionSun
@@ -190,7 +190,7 @@ Public Class uPanelKartaPohybyZaSkladyOBJaCPCD
                 _dataSource.Add(cpcdHelper.GetFirstRowFromKarta(Me.kartaDetail.Karta, Me.kartaDetail.Katalog))
             End If
 
-            Me.InitAsParent(_dataSource)
+            Me.InitAsParent(_dataSource, Nothing, appWin, True, True, Nothing)
 
             ' Puts back the grid filter saved by the handler that triggered this reload.
             If Not String.IsNullOrEmpty(UlozenyFilterExpression) Then
@@ -205,8 +205,8 @@ Public Class uPanelKartaPohybyZaSkladyOBJaCPCD
 
             Dim lSklad = CType(Me.BarEditItemSklad.EditValue, ListSklad).Oid
 
-            Dim cusrPristupPFD = ADE.AplikaciaDataEcoSun.AktualnyUzivatel.PristupAgendyCZV("OasisPolPFD_OBJV")
-            Dim cusrPristupPFV = ADE.AplikaciaDataEcoSun.AktualnyUzivatel.PristupAgendyCZV("OasisPolPFV_OBJD")
+            Dim cusrPristupPFD = ADE.AplikaciaDataEcoSun.AktualnyUzivatel.PristupAgendyCZV("OasisPolPFD_OBJV", eOpravnenieAgendaCo.Citanie)
+            Dim cusrPristupPFV = ADE.AplikaciaDataEcoSun.AktualnyUzivatel.PristupAgendyCZV("OasisPolPFV_OBJD", eOpravnenieAgendaCo.Citanie)
 
             ' Nothing operands, from full rights or "Všetky", are skipped by CriteriaOperator.And
             ' and add no condition.
@@ -248,7 +248,7 @@ Public Class uPanelKartaPohybyZaSkladyOBJaCPCD
             Else
                 _dataSource.Add(cpcdHelper.GetFirstRowFromKarta(Me.kartaDetail.Karta, Me.kartaDetail.Katalog))
             End If
-            Me.InitAsParent(_dataSource)
+            Me.InitAsParent(_dataSource, Nothing, appWin, True, True, Nothing)
 
             If Not String.IsNullOrEmpty(UlozenyFilterExpression) Then
                 GridView.ActiveFilterString = UlozenyFilterExpression
