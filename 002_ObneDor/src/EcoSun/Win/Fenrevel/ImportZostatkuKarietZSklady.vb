@@ -71,7 +71,7 @@ Public Class ImportZostatkuKarietZSklady
         ColSklady.Sorting = sortsk1
         SpolFun.BindXpoLookup(pbLookUpEditXpcSklad, "CisloNazov", ColSklady, "", New String() {"Cislo", "Nazov"}, Nothing, 0)
 
-        custcriteriaZak = CriteriaOperator.Parse("Typ=?", eTypPripadu.ZAKAZKA)
+        custcriteriaZak = CriteriaOperator.Parse("Typ=?", eTypPripadu.Zákazka)
         Dim OrganizaciaWhere As CriteriaOperator = Nothing
         ' This cast assumes every document reaching here is a tDokladFenrevelShop. When there is no
         ' Organizacia, OrganizaciaWhere stays Nothing and CriteriaOperator.And drops it, so job
@@ -242,7 +242,7 @@ Public Class ImportZostatkuKarietZSklady
         ImportPriebeh("-", "-", "0", -3, False, False)
         ' Prices are refreshed for every document except inventories.
         If CType(DokladPreImport, tDokladFenrevelShop).Tpoh <> 600 Then
-            upanelgrid.AktualizujCeny(eCenoveHladiny.VyrovnacieCeny)
+            upanelgrid.AktualizujCeny(eCenoveHladiny.Žiadna_cena)
         End If
     End Sub
 

@@ -53,7 +53,7 @@ Public Class ImportIneTXT_Ralvevio
     ''' </summary>
     Private ReadOnly Property ImportovaneTxtNazov As String
         Get
-            If Doklad.Tpoh = eTpoh.RalvevioImportPrijemUhrada Then
+            If Doklad.Tpoh = eTpoh.PE Then
                 Return SkusNajstNazovSuboruPE()
             Else
                 Return String.Format("DLX_{0}.txt", CisloDokladu)
@@ -90,7 +90,7 @@ Public Class ImportIneTXT_Ralvevio
         If GlobalFenrevel.Ralvevio_cestaPreExportImport.IsNotEmpty Then BButtonEditAdresar.Text = GlobalFenrevel.Ralvevio_cestaPreExportImport
         BButtonEditSubor.Text = ImportovaneTxtNazov
 
-        If Doklad.Tpoh = eTpoh.RalvevioImportPrijemUhrada Then
+        If Doklad.Tpoh = eTpoh.PE Then
             BButtonEditSubor.Focus()
             BButtonEditSubor.Select()
             BButtonEditSubor.Focus()
@@ -1158,7 +1158,7 @@ Public Class ImportIneTXT_Ralvevio
                     Continue For
                 End If
 
-                Dim dokladNaUprmenie = New XPQuery(Of tDokladFS)(uow).Where(Function(x) x.Tpoh = eTpoh.RalvevioImportPrijemUhrada AndAlso x.DL AndAlso x.Cislo = idCislaDL).FirstOrDefault
+                Dim dokladNaUprmenie = New XPQuery(Of tDokladFS)(uow).Where(Function(x) x.Tpoh = eTpoh.PE AndAlso x.DL AndAlso x.Cislo = idCislaDL).FirstOrDefault
                 If dokladNaUprmenie Is Nothing Then
                     pTexty.Add($"ERROR - nepodarilo sa najst DL s cislom {idCislaDL}")
                     Continue For
