@@ -1178,6 +1178,9 @@ Public Enum eTypKarty
     <System.ComponentModel.Browsable(False)> VyrobaSluzbaCinnost = 51
     <System.ComponentModel.Browsable(False)> KontaktnePodstatneMeno = 52
     <System.ComponentModel.Browsable(False)> VyrobokN = 53
+    ' s14g002j: card kinds of the other data version 002's EditKartaKomponent names (the ambulant price is offered for them)
+    <System.ComponentModel.Browsable(False)> Surovina = 70
+    <System.ComponentModel.Browsable(False)> ExterneSluzby = 71
 End Enum
 
 Public Enum eTypMJ
@@ -1330,4 +1333,8 @@ Public Enum eTpoh
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("obNakup")> obNakup = 936
     ' s13g021c: the closing-balance row of the stock movements list (021 PohybyZaSkladyHelper; its opening row is PS)
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("PoK")> PoK = 937
+    ' s14g002j: row kinds of the other data version 002's card movement panels (uPanelKartaPohybyZaSklady*) shade
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Prevod")> Prevod = 950
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Predaj")> Predaj = 951
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("PredchoziObdobi")> PredchoziObdobi = 952
 End Enum

@@ -94,7 +94,7 @@ Public Class uPanelKartaPohybyZaSklady5
 
         ' Opens the panel on its own unit of work for the current application year.
         Uow = New UnitOfWorkEcoSun(Me.appWin.AplikaciaData)
-        Uow.ParamObjekt = New ParametreObdobiaPreUow(Me.appWin.AplikaciaData.ROT.Obdobie, ROTVyberTyp.AplikačnýRok)
+        Uow.ParamObjekt = New ParametreObdobiaPreUow(Me.appWin.AplikaciaData.ROT.Obdobie, 12)
 
         DC_Postfix = "KPZS"
         TypLayout = "KPZS"
@@ -297,7 +297,7 @@ Public Class uPanelKartaPohybyZaSklady5
 
         If vvv IsNot Nothing Then
             Dim prow As tPohybyZaSklady = CType(vvv, tPohybyZaSklady)
-            If prow.Tpoh = eTpoh.Prevod Then
+            If prow.MovementKind = eTpoh.Prevod Then
                 e.Appearance.BackColor = System.Drawing.Color.LightGray
                 e.HighPriority = True
             End If
