@@ -29,6 +29,8 @@ Partial Public Module SpolFunES
         PFD = 3
         ' s13g002f: names of the other data version the document windows (002, issue 23) use
         <System.ComponentModel.Browsable(False)> OasisSkladTovaru = 4
+        ' s14g002k: uPanelGridOVPFD's import of the issued orders (002)
+        <System.ComponentModel.Browsable(False)> ObjVystavene = 5
     End Enum
 
 End Module

@@ -262,6 +262,8 @@ Public Enum eCharakterKarty
     <System.ComponentModel.Browsable(False)> Sluzba = 41
     <System.ComponentModel.Browsable(False)> kskcVlastnySortiment = 42
     <System.ComponentModel.Browsable(False)> kskcVlastnyvyrobok = 43
+    ' s14g002k: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> Material = 44
 End Enum
 
 #End Region

@@ -249,6 +249,10 @@ Public Enum eDphTyp
     ' Names another version of the program uses (014 r5f callers).
     DphTuz = 400
     MaloobchodPF = 500
+    ' s14g002k: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> Vypocitane0 = 600
+    <System.ComponentModel.Browsable(False)> Vypocitane = 610
+    <System.ComponentModel.Browsable(False)> OsobitnaSadzba = 620
 End Enum
 
 ''' <summary> Hladina DPH v tabuľke </summary>
@@ -357,6 +361,8 @@ Public Enum eEmailExp1
     <Description("E-mail o expedícii odoslaný")> ExpediaciaOdoslany = 3
     <Description("Fa vytvorená")> FaVytvorena = 4
     <Description("E-mail s FA odoslaný")> PDFFaOdoslany = 5
+    ' s14g002k: names of the other data version the document windows (002, issue 23) use
+    <Description("Uhradená")> Uhradena = 6
 End Enum
 
 Public Enum eIsDocKarta

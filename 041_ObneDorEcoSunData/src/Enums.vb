@@ -604,4 +604,8 @@ Public Enum FakturaTlacakFV
     EmailZmluva = ZM
     PDFFaktura = SK
     PDFFakturaSjednodBezomeni = SK
+    ' s14g002k: the invoice PDF of the document windows (002): EditVE's automatic PDF and uPanelGridVe's PDF with the
+    ' cards' attachments (the attachments come from PribalitAjPrilohyKariet, the print is the Slovak invoice as above)
+    FABFAPEVE = SK
+    FakturaSPrilohami = SK
 End Enum

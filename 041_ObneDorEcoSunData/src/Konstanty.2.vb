@@ -250,6 +250,10 @@ Public Enum eTypZbernyDoklad
     <System.ComponentModel.Browsable(False)> PrijemkovaZberna = 32
     ' s13g021c: a delivery note collected, with others, into one collective invoice (021 GenerovanieZbernychFaktur)
     <System.ComponentModel.Browsable(False)> ViacDoklJedenaZbernaFa = 33
+    ' s14g002k: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> ZberHF = 34
+    <System.ComponentModel.Browsable(False)> ZberVoVŠeobecný = 35
+    <System.ComponentModel.Browsable(False)> Pevny = 36
 End Enum
 
 Public Enum eTypZbernaPolozka
@@ -1315,4 +1319,9 @@ Public Enum eTpoh
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("obNakup")> obNakup = 936
     ' s13g021c: the closing-balance row of the stock movements list (021 PohybyZaSkladyHelper; its opening row is PS)
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("PoK")> PoK = 937
+    ' s14g002k: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> otocenaPokladnica = 938
+    <System.ComponentModel.Browsable(False)> zostatocnaPokladnica = 939
+    <System.ComponentModel.Browsable(False)> NA_ROZVOZ = 940
+    <System.ComponentModel.Browsable(False)> RalvevioImportPrijemUhrada = 941
 End Enum

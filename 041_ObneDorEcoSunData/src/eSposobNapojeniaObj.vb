@@ -10,4 +10,6 @@ Public Enum eSposobNapojeniaObj
 	Napojit
     ' r5c: TBGDocuxWatcher (014) names
     BezPrijmu = 2
+    ' s14g002k: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> KopiaPolozky = 3
 End Enum

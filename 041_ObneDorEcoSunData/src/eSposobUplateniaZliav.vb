@@ -11,4 +11,6 @@ Public Enum eSposobUplateniaZliav
     PodlaOBJ
     ' r5c: TBGDocuxWatcher (014) names
     PoMnozstve = 2
+    ' s14g002k: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> NeUplatňovať = 3
 End Enum

@@ -61,4 +61,6 @@ Public Enum eZdrojOBJD
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> ImportCSVJ_30 = 180
     <System.ComponentModel.Browsable(False)> ImportCSVP_40 = 181
+    ' s14g002k: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> PredchOdober = 182
 End Enum

@@ -25,6 +25,8 @@ Partial Public Class tDokladOPF
         <Description("Nepotvrdená")> Nepotvrdena = 9
         <Description("Potvrdená")> Potvrdena = 10
         <Description("Pripravená")> Pripravena = 20
+        ' s14g002k: names of the other data version the document windows (002, issue 23) use
+        <Description("Uhradená")> Uhradene = 30
     End Enum
 
     ''' <summary>

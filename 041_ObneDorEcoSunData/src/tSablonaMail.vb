@@ -75,6 +75,8 @@ Public Class tSablonaMail
         ObjednavkaZmenaDoprava = 111        ' posielaj dodací list.
         ObjednavkaZmenaStav = 121        ' posielaj dodací list.
         Pri_automatickej_fakturacii = 131        ' r5e: GLSImportStavu, when the invoice is made automatically.
+        ' s14g002k: names of the other data version the document windows (002, issue 23) use
+        Schvalen = 141
     End Enum
 
     <NonPersistent()> Public Shared EditForm As System.Type

@@ -48,7 +48,7 @@ Public Class EditON
                 ' This is an exact type match, so a panel derived from uPanelGridPe does not
                 ' trigger the card display.
                 If CType(ParentPanel, Fw.Win.bPanelData).ParentPanel.GetType() Is GetType(uPanelGridPe) Then
-                    If ADE.Nastavenia.UzivatelOasis.ZmenuCenyPredCenyVykonatPodla = Data.eZmenaCenyNakupu.PoziadaniON OrElse ADE.Nastavenia.GlobalOasis.ZmenaPredajnychCienPoZadaniON Then
+                    If ADE.Nastavenia.UzivatelOasis.ZmenuCenyPredCenyVykonatPodla = Data.eZmenaCenyNakupu.PoslednaNakupCenaON OrElse ADE.Nastavenia.GlobalOasis.ZmenaPredajnychCienPoZadaniON Then
                         Dim Polozky As IEnumerable(Of Data.tPolFS) = DajVybraneAleboVsetkyPolozky()
                         For Each Polozka As Data.tPolFS In Polozky
 

@@ -108,10 +108,10 @@ Public Class ExportKrosOmegaFV
         For Each XeFa As Data.tDokladVE In FaktOznacenePreVyexportovanie
             ' The filters apply only for the two listed panel modes. In any other mode, every
             ' marked document is exported.
-            If Panel.FaSkl = Data.eFaSkl.SkladovyDoklad And Not XeFa.DL Then
+            If Panel.FaSkl = Data.eFaSkl.SKL And Not XeFa.DL Then
                 Continue For
             End If
-            If Panel.FaSkl = Data.eFaSkl.Faktura And Not XeFa.FA Then
+            If Panel.FaSkl = Data.eFaSkl.FA And Not XeFa.FA Then
                 Continue For
             End If
 

@@ -816,7 +816,7 @@ Namespace EcoSun.Win.Fenrevel
         ' items. Equal stock card, name, both prices and VAT rate merge into one line with summed
         ' Vydaj. The same card at a different price stays a separate line.
         Dim komponenty = (From rv In pol1.Group
-                          Where rv.p.Oid <> pol1.hlavnyVyrobok.Oid AndAlso CType(rv.p, tPolFS).CharakterPolozky <> eCharakterPolozky.Nadradena
+                          Where rv.p.Oid <> pol1.hlavnyVyrobok.Oid AndAlso CType(rv.p, tPolFS).CharakterPolozky <> eCharakterPolozky.Vyrobok
                           Group By rv.p.SkladKarta, rv.p.Nazov, rv.p.CenaBezDph, rv.p.CenaDph, rv.p.DphSadzba Into Group).ToList
 
         ' Component lines follow the row order of their earliest item, so the file keeps the

@@ -75,7 +75,7 @@ Public Class ExportToXmlTalterix
             lLastDoc += 1
             ' FenrevelShopCode100 documents without a variable symbol get no file and do not change the
             ' result.
-            If tDokladFSSun.Tpoh = eTpoh.FenrevelShopCode100 AndAlso CType(CObj(tDokladFSSun), tDokladPE).VS = "" Then Continue For
+            If tDokladFSSun.Tpoh = eTpoh.PE AndAlso CType(CObj(tDokladFSSun), tDokladPE).VS = "" Then Continue For
             lVystupReport = New IO.StringWriter
 
             lVystupReport.WriteLine("<Dokument>")

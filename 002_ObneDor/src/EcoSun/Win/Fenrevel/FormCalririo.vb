@@ -49,7 +49,7 @@ Public Class FormCalririo
         Me.BImageComboBoxEditVyber.OdstranItem(eTypVyberu.VsetkyObrazovky, eTypVyberu.CeleMnozstvoFiltrovanehoVyberu, eTypVyberu.CeleMnozstvoRozsiahleFiltrovanehoVyberu) 'Odstrániť z výberu cvancíky
         BImageComboBoxEditVyber.EditValue = eTypVyberu.AktualnyRiadok
 
-        SpolFun.BindXpoLookup(Me.BLookUpEditXpcSlužba, "Nazov", New XPServerCollectionSourceSun(Uow, GetType(CalririoCourier)),, New String() {"Nazov"})
+        SpolFun.BindXpoLookup(Me.BLookUpEditXpcSlužba, "Nazov", New XPServerCollectionSourceSun(Uow, GetType(CalririoCourier)), Nothing, New String() {"Nazov"})
         NastavDatasourceKurierov()
 
         NastavNazovTlacidla()

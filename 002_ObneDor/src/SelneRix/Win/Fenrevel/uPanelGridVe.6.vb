@@ -316,7 +316,7 @@ Partial Public Class uPanelGridVe
                                 x.DatumV = datumVystavenia
                                 x.DatumDanPln = datumSplatnosti
                                 x.Datum = datumSplatnosti
-                                x.EmailExp1 = eEmailExp1.FakturaPO
+                                x.EmailExp1 = eEmailExp1.FaVytvorena
 
                                 'aktualizacia pd platnych na pau
                                 x.Prepocet()
@@ -366,7 +366,7 @@ Partial Public Class uPanelGridVe
                     d.SdsPoslane = False
                     d.UPSPoslane = False
                     d.TopTransPoslane = False
-                    d.EmailExp1 = eEmailExp1.NeboloPoslane
+                    d.EmailExp1 = eEmailExp1.Nedefinovany
                     d.GLSTlac = False
                     d.CalririoPoslane = False
                 Next

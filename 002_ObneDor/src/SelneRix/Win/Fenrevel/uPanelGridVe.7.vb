@@ -150,7 +150,7 @@ Partial Public Class uPanelGridVe
         If Poslany Then lDoklad.PoslanyEmailPoDoruceni = True
         ' Set whether or not the send succeeded. It replaces the state the button handlers select
         ' on, so the next run does not retry this document.
-        lDoklad.EmailExp1 = If(ZTypu, eEmailExp1.NotifikaciaZOD, eEmailExp1.NotifikaciaExpediciaOdoslana)
+        lDoklad.EmailExp1 = If(ZTypu, eEmailExp1.PDFFaOdoslany, eEmailExp1.ExpediaciaOdoslany)
         For Each dFS2OP As tDokladOPF In lDoklad.Objednavky.Cast(Of tDokladOPF2FS).Where(Function(x) x.Objednavka IsNot Nothing).Select(Function(x) x.Objednavka)
             ' Application logic is switched off so the paid state is assigned directly to the
             ' source order.
@@ -189,7 +189,7 @@ Partial Public Class uPanelGridVe
     Private Sub BarButtonItemHromadneOdoslanie_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemHromadneOdoslanie.ItemClick
         If oAplikaciaData.SpolocneAppData.Baz Then
             ' Selects every matching invoice in the session, not the grid selection.
-            Dim lNotifikaciaZOD As List(Of tDokladVE) = (From d As tDokladVE In New XPQuery(Of tDokladVE)(Uow) Where d.FA AndAlso d.EmailExp1 = eEmailExp1.NotifikaciaFaldMail).ToList()
+            Dim lNotifikaciaZOD As List(Of tDokladVE) = (From d As tDokladVE In New XPQuery(Of tDokladVE)(Uow) Where d.FA AndAlso d.EmailExp1 = eEmailExp1.FaVytvorena).ToList()
             If lNotifikaciaZOD.Count > 0 Then
                 SpolFun.WaitForStartApp(True, "Informácia o notifikácii - odosielanie FA.", "ČP", Nothing, Nothing, False)
                 Dim lADE As AplikaciaDataSelnerix = oAplikaciaWin.AplikaciaData
@@ -216,7 +216,7 @@ Partial Public Class uPanelGridVe
         If oAplikaciaData.SpolocneAppData.Baz Then
             Me.Refresh()
             ' Unlike the invoice run, this does not filter on FA.
-            Dim lNotifikaciaExpedicia = (From d As tDokladVE In New XPQuery(Of tDokladVE)(Uow) Where d.EmailExp1 = eEmailExp1.NotifikaciaExpedicia).ToList()
+            Dim lNotifikaciaExpedicia = (From d As tDokladVE In New XPQuery(Of tDokladVE)(Uow) Where d.EmailExp1 = eEmailExp1.Vyexpedovany).ToList()
             If lNotifikaciaExpedicia.Count > 0 Then
                 SpolFun.WaitForStartApp(True, "Informácia o notifikácii - doklady vyexpedované.", "ČP", Nothing, Nothing, False)
                 Dim lADE As AplikaciaDataSelnerix = oAplikaciaWin.AplikaciaData
