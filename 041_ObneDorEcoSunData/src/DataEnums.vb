@@ -263,7 +263,7 @@ Public Enum eCharakterKarty
     <System.ComponentModel.Browsable(False)> kskcVlastnySortiment = 42
     <System.ComponentModel.Browsable(False)> kskcVlastnyvyrobok = 43
     ' s14g002k: names of the other data version the document windows (002, issue 23) use
-    <System.ComponentModel.Browsable(False)> Material = 44
+    <System.ComponentModel.Browsable(False)> Material = 49
 End Enum
 
 #End Region

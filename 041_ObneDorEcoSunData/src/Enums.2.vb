@@ -250,9 +250,9 @@ Public Enum eDphTyp
     DphTuz = 400
     MaloobchodPF = 500
     ' s14g002k: names of the other data version the document windows (002, issue 23) use
-    <System.ComponentModel.Browsable(False)> Vypocitane0 = 600
-    <System.ComponentModel.Browsable(False)> Vypocitane = 610
-    <System.ComponentModel.Browsable(False)> OsobitnaSadzba = 620
+    <System.ComponentModel.Browsable(False)> Vypocitane0 = 670
+    <System.ComponentModel.Browsable(False)> Vypocitane = 671
+    <System.ComponentModel.Browsable(False)> OsobitnaSadzba = 672
 End Enum
 
 ''' <summary> Hladina DPH v tabuľke </summary>
@@ -498,6 +498,8 @@ Public Enum eDphVypocet
     <Browsable(False)> <Description("Z ceny s DPH, DPH nepočítať")> zCenyDphNepocitat = 90
     ' s13g021c: the Obrirex web order import (021 ImportXMLWebObjObrirex) names it for its orders
     <Browsable(False)> <Description("Prepočet na cenu vrátane poukazov")> VypocetJePrepocetNaCenuVratanePoukazy = 100
+    ' s14g002k: names of the other data version the document windows (002, issue 23) use
+    <Browsable(False)> Evidencny = 170
 End Enum
 
 Public Enum eDmvZmenaSadzbyPreKategoriu

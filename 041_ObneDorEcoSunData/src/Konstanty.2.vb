@@ -251,9 +251,9 @@ Public Enum eTypZbernyDoklad
     ' s13g021c: a delivery note collected, with others, into one collective invoice (021 GenerovanieZbernychFaktur)
     <System.ComponentModel.Browsable(False)> ViacDoklJedenaZbernaFa = 33
     ' s14g002k: names of the other data version the document windows (002, issue 23) use
-    <System.ComponentModel.Browsable(False)> ZberHF = 34
-    <System.ComponentModel.Browsable(False)> ZberVoVŠeobecný = 35
-    <System.ComponentModel.Browsable(False)> Pevny = 36
+    <System.ComponentModel.Browsable(False)> ZberHF = 70
+    <System.ComponentModel.Browsable(False)> ZberVoVŠeobecný = 71
+    <System.ComponentModel.Browsable(False)> Pevny = 72
 End Enum
 
 Public Enum eTypZbernaPolozka
@@ -1320,8 +1320,10 @@ Public Enum eTpoh
     ' s13g021c: the closing-balance row of the stock movements list (021 PohybyZaSkladyHelper; its opening row is PS)
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("PoK")> PoK = 937
     ' s14g002k: names of the other data version the document windows (002, issue 23) use
-    <System.ComponentModel.Browsable(False)> otocenaPokladnica = 938
-    <System.ComponentModel.Browsable(False)> zostatocnaPokladnica = 939
-    <System.ComponentModel.Browsable(False)> NA_ROZVOZ = 940
-    <System.ComponentModel.Browsable(False)> RalvevioImportPrijemUhrada = 941
+    <System.ComponentModel.Browsable(False)> otocenaPokladnica = 1170
+    <System.ComponentModel.Browsable(False)> zostatocnaPokladnica = 1171
+    <System.ComponentModel.Browsable(False)> NA_ROZVOZ = 1172
+    <System.ComponentModel.Browsable(False)> RalvevioImportPrijemUhrada = 1173
+    <System.ComponentModel.Browsable(False)> PEZA = 1174
+    <System.ComponentModel.Browsable(False)> OP = 1175
 End Enum

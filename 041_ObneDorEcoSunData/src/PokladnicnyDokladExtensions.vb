@@ -33,6 +33,8 @@ Public Module PokladnicnyDokladExtensions
         Return vysledok - (tretePoslednyCislo * 0.01D)
     End Function
 
+    ' s14g002k: FormSkenovanieBlockovFenrevel (002) calls cena.DajCenaBezDph(dph)
+    <System.Runtime.CompilerServices.Extension()>
     Public Function DajCenaBezDph(cena As Decimal, dph As Decimal) As Decimal
         ' Removes VAT from a gross price, rounded to cents. For example, 1.00 at 20 gives 1.00 /
         ' 1.2 = 0.8333, which rounds to 0.83.

@@ -62,5 +62,5 @@ Public Enum eZdrojOBJD
     <System.ComponentModel.Browsable(False)> ImportCSVJ_30 = 180
     <System.ComponentModel.Browsable(False)> ImportCSVP_40 = 181
     ' s14g002k: names of the other data version the document windows (002, issue 23) use
-    <System.ComponentModel.Browsable(False)> PredchOdober = 182
+    <System.ComponentModel.Browsable(False)> PredchOdober = 187
 End Enum

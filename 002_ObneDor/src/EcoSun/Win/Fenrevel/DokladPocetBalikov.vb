@@ -491,9 +491,9 @@ Public Class DokladPocetBalikov
 
       Dim result = Await Me.CalririoService.CheckCouriers()
 
-      If result.success Then
-        BLookUpEditXpcSluzba.Properties.DataSource = result.sluzby
-        sluzby = result.sluzby
+      If result.Item1 Then
+        BLookUpEditXpcSluzba.Properties.DataSource = result.Item2
+        sluzby = result.Item2
       Else
         Exit Sub
       End If
@@ -539,13 +539,13 @@ Public Class DokladPocetBalikov
 
         dodavka = DirectCast(Doklad, tDokladODPFV)
 
-        objVe = dodavka.DokladyFS.Cast(Of tDokladOPF2FS).Where(Function(x) x.DokladFS.Tpoh = eTypPohyby.DL AndAlso x.DokladFS.DL).Select(Function(x) DirectCast(x.DokladFS, tDokladVE)).FirstOrDefault()
+        objVe = dodavka.DokladyFS.Cast(Of tDokladOPF2FS).Where(Function(x) x.DokladFS.Tpoh = eTpoh.VE AndAlso x.DokladFS.DL).Select(Function(x) DirectCast(x.DokladFS, tDokladVE)).FirstOrDefault()
 
       Else
         If n = GetType(tDokladVE) Then
           objVe = DirectCast(Doklad, tDokladVE)
 
-          dodavka = objVe.Objednavky.Cast(Of tDokladOPF2FS).Where(Function(x) x.Objednavka.Tpoh = eTypPohyby.OPFV AndAlso x.Objednavka.OBJ).Select(Function(x) DirectCast(x.Objednavka, tDokladODPFV)).FirstOrDefault()
+          dodavka = objVe.Objednavky.Cast(Of tDokladOPF2FS).Where(Function(x) x.Objednavka.Tpoh = eTpoh.OD_PFV AndAlso x.Objednavka.OBJ).Select(Function(x) DirectCast(x.Objednavka, tDokladODPFV)).FirstOrDefault()
 
         End If
       End If

@@ -126,7 +126,7 @@ Public Class ExportToXmlOrionVEF
             Select Case FAkturka.FormaUhrady
                 Case eFormaUhrady.HOT
                     PridajVystupRiadok(lXml, "payment_means", "10", 1)
-                Case eFormaUhrady.Prevod
+                Case eFormaUhrady.PP
                     PridajVystupRiadok(lXml, "payment_means", "42", 1)
                 Case Else
                     PridajVystupRiadok(lXml, "payment_means", "42", 1)
@@ -367,7 +367,7 @@ Public Class ExportToXmlOrionVEF
                             PridajVystupRiadok(lXml, "item_type", "Z", 1)
                         Case eTypKarty.Poznamka
                             PridajVystupRiadok(lXml, "item_type", "O", 1)
-                        Case eTypKarty.TovarMat
+                        Case eTypKarty.Materiál
                             PridajVystupRiadok(lXml, "item_type", "Z", 1)
                         Case Else
                             PridajVystupRiadok(lXml, "item_type", "S", 1)
@@ -431,7 +431,7 @@ Public Class ExportToXmlOrionVEF
 
                 lXml.WriteLine("    <vat>")
                 Select Case lVatPolozka.DphSadzba.TypDph
-                    Case eDphTyp.Nula
+                    Case eDphTyp.Nulová
                         ' Option Compare Text makes this match case-insensitive. A zero-rate row
                         ' with supply code VEU02 goes into group 2, and every other zero-rate row
                         ' into group 0.
@@ -440,7 +440,7 @@ Public Class ExportToXmlOrionVEF
                         Else
                             PridajVystupRiadok(lXml, "vat_group", "0", 1)
                         End If
-                    Case eDphTyp.Ztzaklnizsaz
+                    Case eDphTyp.Znížená
                         ' Rows arrive ordered by rate, so the first reduced-rate row gets group
                         ' "1" and each further one a suffix: three such rows give "1", "1.2" and
                         ' "1.3". The counters are declared inside the invoice loop, so numbering
@@ -452,7 +452,7 @@ Public Class ExportToXmlOrionVEF
                             PridajVystupRiadok(lXml, "vat_group", s, 1)
                         End If
                         lcpVAT += 1
-                    Case eDphTyp.Ztzaklzam
+                    Case eDphTyp.Základná
                         ' Standard-rate rows are numbered the same way: "2", then "2.2", "2.3".
                         ' VAT types other than the three handled here write no vat_group element.
                         If lcpVAT2 = 1 Then

@@ -217,7 +217,7 @@ Public Class ImportIneCsv_PelmevexOPF
         ' the third row as 1/2.
         pocetR = Retazce.PocetVyskytov(stableka, vbCr)
 
-        Global.ObneDor.Fw.Win.AplikaciaWin.AktualizujProgress(pSubor.FullName, String.Empty, pocetR.ToString, , True)
+        Global.ObneDor.Fw.Win.AplikaciaWin.AktualizujProgress(pSubor.FullName, String.Empty, pocetR.ToString, -1, True)
 
         Dim Uow As New UnitOfWorkEcoSun(AplikaciaData)
         Dim actualHlavickaFA As tDokladOPF = Nothing
@@ -621,7 +621,7 @@ Public Class ImportIneCsv_PelmevexOPF
             End If
             karta = New tKartaSkladova(tmpUow)
             karta.Katalog = katalog
-            karta.Typ = eTypKarty.Tovar56
+            karta.Typ = eTypKarty.Tovar
             ' XPO objects cannot be mixed across sessions, so the warehouse is first loaded into
             ' tmpUow.
             karta.Sklad = tmpUow.GetObjectByOid(Of tSklad)(contiSklad)
@@ -756,7 +756,7 @@ Public Class ImportIneCsv_PelmevexOPF
 
         pocetR = Retazce.PocetVyskytov(stableka, vbCr)
 
-        Global.ObneDor.Fw.Win.AplikaciaWin.AktualizujProgress(pSubor.FullName, String.Empty, pocetR.ToString, , True)
+        Global.ObneDor.Fw.Win.AplikaciaWin.AktualizujProgress(pSubor.FullName, String.Empty, pocetR.ToString, -1, True)
 
         Dim Uow As New UnitOfWorkEcoSun(AplikaciaData)
         Dim actualHlavickaFA As tDokladVE = Nothing

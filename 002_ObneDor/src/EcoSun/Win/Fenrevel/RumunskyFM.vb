@@ -198,7 +198,7 @@ Public Class RumunskyFM
         If Doklad.Saldo Is Nothing Then
             Doklad.Saldo = New ObneDor.EcoSun.Data.tSaldo(Doklad.Uow)
             Doklad.NaplnSaldoPodlaTypuDokladu()
-            Doklad.Saldo.Agenda = eSaldoAgenda.VystaveneFaktury
+            Doklad.Saldo.Agenda = eSaldoAgenda.FaktúryVystavené
             Doklad.Saldo.PovolNulovePolozky = True
         End If
 
@@ -218,11 +218,11 @@ Public Class RumunskyFM
 
         ' The cash payment line is written even when the cash part is zero. It is the only path
         ' that creates a cash receipt, and it numbers the invoice if it has none.
-        GenerovatSaldoPolozka(Doklad, eSaldoPolTyp.Uhrada, eDruhPlatidla.Hotovost, vPokladnica, vUcetH, vHS, vHotovost)
+        GenerovatSaldoPolozka(Doklad, eSaldoPolTyp.Úhrada, eDruhPlatidla.Hotovost, vPokladnica, vUcetH, vHS, vHotovost)
 
         If vKartou <> 0 Then
-            GenerovatSaldoPolozka(Doklad, eSaldoPolTyp.Predpis, eDruhPlatidla.KartovaVycitavackaUctNiejePK, vPokladnica, vUcetK, vHS, vKartou)
-            GenerovatSaldoPolozka(Doklad, eSaldoPolTyp.Uhrada, eDruhPlatidla.KartovaVycitavackaUctNiejePK, vPokladnica, vUcetK, vHS, vKartou)
+            GenerovatSaldoPolozka(Doklad, eSaldoPolTyp.Predpis, eDruhPlatidla.PlatobnaKarta, vPokladnica, vUcetK, vHS, vKartou)
+            GenerovatSaldoPolozka(Doklad, eSaldoPolTyp.Úhrada, eDruhPlatidla.PlatobnaKarta, vPokladnica, vUcetK, vHS, vKartou)
         End If
 
         Doklad.Saldo.CisloDokladu = Doklad.CisloFa
@@ -267,7 +267,7 @@ Public Class RumunskyFM
         vSaldoPol.UctovaneInde = True
 
         ' Every payment kind other than the card reader maps to Hotovost.
-        vSaldoPol.FormaUhrady = If(pDruhPlatidla <> eDruhPlatidla.KartovaVycitavackaUctNiejePK, eFormaUhrady.HOT, eFormaUhrady.Karta)
+        vSaldoPol.FormaUhrady = If(pDruhPlatidla <> eDruhPlatidla.PlatobnaKarta, eFormaUhrady.HOT, eFormaUhrady.PlatobnaKarta)
         vSaldoPol.DruhPlatidla = pDruhPlatidla
         vSaldoPol.Ucet = pUcet
 
@@ -276,14 +276,14 @@ Public Class RumunskyFM
                 vSaldoPol.CmPredpis = pCmSuma
                 ' The foreign amount is converted with the rate read above for the line's date.
                 vSaldoPol.Predpis = PrepoctyOasis.DajCenuZoZahranicnej(vSaldoPol.CmPredpis, vSaldoPol.Kurz, eZaokruhlenie.Norm)
-            Case eSaldoPolTyp.Uhrada
+            Case eSaldoPolTyp.Úhrada
                 vSaldoPol.CmUhrada = pCmSuma
                 vSaldoPol.Uhrada = PrepoctyOasis.DajCenuZoZahranicnej(vSaldoPol.CmUhrada, vSaldoPol.Kurz, eZaokruhlenie.Norm)
         End Select
 
         If Not pPokladna Is Nothing Then vSaldoPol.DruhDokladu = pPokladna.PrijemDruhDokladu
 
-        If Not pPokladna Is Nothing AndAlso pSaldoTyp = eSaldoPolTyp.Uhrada AndAlso pDruhPlatidla = eDruhPlatidla.Hotovost Then
+        If Not pPokladna Is Nothing AndAlso pSaldoTyp = eSaldoPolTyp.Úhrada AndAlso pDruhPlatidla = eDruhPlatidla.Hotovost Then
             vSaldoPol.OidPokladnicnyDokladPol = VratFakturaSaldoPridatPokladnicnyDoklad(pHlavicka, pPokladna, vSaldoPol)
         End If
 
@@ -295,7 +295,7 @@ Public Class RumunskyFM
         vPokladnicnyDoklad.Pokladna = pPokladna
         vPokladnicnyDoklad.Datum = pUhrada.Datum
         vPokladnicnyDoklad.DruhDokladu = vPokladnicnyDoklad.Pokladna.PrijemDruhDokladu
-        vPokladnicnyDoklad.PV = ePoklPohyb.Prijem
+        vPokladnicnyDoklad.PV = ePoklPohyb.Príjem
         vPokladnicnyDoklad.Zaradeny = False
         vPokladnicnyDoklad.Zauct = True
         vPokladnicnyDoklad.UctovaneInde = True

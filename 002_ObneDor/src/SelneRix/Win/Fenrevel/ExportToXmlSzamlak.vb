@@ -117,7 +117,7 @@ Namespace SelneRix.Win.Fenrevel
                 poradoveCislo += 1
                 ' AndAlso checks the type first, so the cast to tDokladPEVE is attempted only for
                 ' VOAS documents.
-                If lPohodaFS.Tpoh = eTpoh.VOAS AndAlso CType(lPohodaFS, tDokladPEVE).VS = "" Then Continue For 'preskocenie faktury ak je to Tpoh 100 a nema VS - draft faktura
+                If lPohodaFS.Tpoh = eTpoh.PE AndAlso CType(lPohodaFS, tDokladPEVE).VS = "" Then Continue For 'preskocenie faktury ak je to Tpoh 100 a nema VS - draft faktura
                 ' OP documents are never exported on this path.
                 If lPohodaFS.Tpoh = eTpoh.OP Then Continue For
                 ' AtvetelSzlasz is always written empty.
@@ -129,7 +129,7 @@ Namespace SelneRix.Win.Fenrevel
                 If lPohodaFS.Tpoh = eTpoh.PEZA Then
                     ' PEZA and all other types use the invoice number; only VOAS uses its own VS.
                     PridajVystupRiadok(lVystup, "VariabilnySymbol", lPohodaFS.CisloFa.ToString, 1)
-                ElseIf lPohodaFS.Tpoh = eTpoh.VOAS Then
+                ElseIf lPohodaFS.Tpoh = eTpoh.PE Then
                     PridajVystupRiadok(lVystup, "VariabilnySymbol", CType(lPohodaFS, tDokladPEVE).VS, 1)
                 Else
                     PridajVystupRiadok(lVystup, "VariabilnySymbol", lPohodaFS.CisloFa.ToString, 1)
@@ -236,7 +236,7 @@ Namespace SelneRix.Win.Fenrevel
                     ' type. PEZA and other types must be tDokladVE, and VOAS must be tDokladPE.
                     PridajVystupRiadok(lVystup, "cisloKvDPH", CType(lPohodaFS, tDokladVE).CisloKV, 1)
                     PridajVystupRiadok(lVystup, "internyVariabilnySymbol", lPohodaFS.CisloFa.ToString, 1)
-                ElseIf lPohodaFS.Tpoh = eTpoh.VOAS Then
+                ElseIf lPohodaFS.Tpoh = eTpoh.PE Then
                     PridajVystupRiadok(lVystup, "cisloKvDPH", CType(lPohodaFS, tDokladPE).CisloKV, 1)
                     PridajVystupRiadok(lVystup, "internyVariabilnySymbol", CType(lPohodaFS, tDokladPE).VS, 1)
                 Else
@@ -262,7 +262,7 @@ Namespace SelneRix.Win.Fenrevel
                     skupina = "OSL"
                     If Not riadokDetail.SkladKarta Is Nothing Then
                         If Not riadokDetail.SkladKarta.Katalog Is Nothing Then
-                            If riadokDetail.SkladKarta.Katalog.Charakter <> eCharakterKarty.Sluzby Then 'Sluzba
+                            If riadokDetail.SkladKarta.Katalog.Charakter <> eCharakterKarty.Sluzba Then 'Sluzba
                                 If Not riadokDetail.SkladKarta.Katalog.KartaSkupina Is Nothing Then
                                     skupina = riadokDetail.SkladKarta.Katalog.KartaSkupina.Skupina
                                 Else
@@ -360,7 +360,7 @@ Namespace SelneRix.Win.Fenrevel
             lVystup.WriteLine("</Doklady>")
 
             ' The whole document is built in memory and written once at the end.
-            FaFileClass.StrToFileUTF8(lVystup.ToString, Subor.FullName)
+            ExportToXmlSzamlak.StrToFileUTF8(lVystup.ToString, Subor.FullName)
 
             Return suc
         End Function
@@ -440,7 +440,7 @@ Namespace SelneRix.Win.Fenrevel
         Sub invoiceHeader(riadokHeader As tDokladFS)
             If riadokHeader.Tpoh = eTpoh.PEZA Then
                 lXml.SetElementValueByParentPath("//Faktury/Faktura/Hlavicka", "Hlavicka", pocetKodov, 0, "VariabilnySymbol", riadokHeader.CisloFa.ToString)
-            ElseIf riadokHeader.Tpoh = eTpoh.VOAS Then
+            ElseIf riadokHeader.Tpoh = eTpoh.PE Then
                 lXml.SetElementValueByParentPath("//Faktury/Faktura/Hlavicka", "Hlavicka", pocetKodov, 0, "VariabilnySymbol", CType(riadokHeader, tDokladPE).VS)
             Else
                 lXml.SetElementValueByParentPath("//Faktury/Faktura/Hlavicka", "Hlavicka", pocetKodov, 0, "VariabilnySymbol", riadokHeader.CisloFa.ToString)
@@ -502,7 +502,7 @@ Namespace SelneRix.Win.Fenrevel
             ''internyVariabilnySymbol
             If riadokPartner.Tpoh = eTpoh.PEZA Then
                 lXml.SetElementValueByParentPath("//Faktury/Faktura/Hlavicka/Info", "Info", pocetKodov, 0, "internyVariabilnySymbol", riadokPartner.CisloFa.ToString)
-            ElseIf riadokPartner.Tpoh = eTpoh.VOAS Then
+            ElseIf riadokPartner.Tpoh = eTpoh.PE Then
                 lXml.SetElementValueByParentPath("//Faktury/Faktura/Hlavicka/Info", "Info", pocetKodov, 0, "internyVariabilnySymbol", CType(riadokPartner, tDokladPE).VS)
             Else
                 lXml.SetElementValueByParentPath("//Faktury/Faktura/Hlavicka/Info", "Info", pocetKodov, 0, "internyVariabilnySymbol", riadokPartner.CisloFa.ToString)
