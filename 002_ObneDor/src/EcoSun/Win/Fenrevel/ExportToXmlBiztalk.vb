@@ -125,7 +125,7 @@ Public Class ExportToXmlBiztalk
             lVystup.WriteLine("  <manifest>")
             lVystup.WriteLine("   <document>")
             lVystup.WriteLine("    <name>xml_document</name>")
-            If uloha.Tpoh = eTpoh.FA Then
+            If uloha.Tpoh = eTpoh.VE Then
 
                 If verzia = eBiztalkVerzia.ediCisla Then
                     PridajVystupRiadok(lVystup, "userdocid", uloha.CisloFa.ToString)
@@ -152,7 +152,7 @@ Public Class ExportToXmlBiztalk
             If inyVlastnaOrganizacia Then
                 PridajVystupRiadok(lVystup, "free_text_1", "Vedený v registri: Okresný úrad Vzorovo, Číslo živnostenského registra: 100-0000")
             End If
-            If uloha.Tpoh = eTpoh.FA Then
+            If uloha.Tpoh = eTpoh.VE Then
 
                 If verzia = eBiztalkVerzia.ediCisla Then
                     PridajVystupRiadok(lVystup, "userdocid", uloha.CisloFa.ToString)
@@ -198,14 +198,14 @@ Public Class ExportToXmlBiztalk
                 Else
                     lVystup.WriteLine($"    <free_text_1>{If(uloha.VlastnaOrganizacia.ObchodnyRegister.IsNotEmpty, uloha.VlastnaOrganizacia.ObchodnyRegister, ADE.Nastavenia.Global.ObchodnyRegister)}</free_text_1>")
                 End If
-                If uloha.Organizacia.BriletorForma <> eBriletorForma.Nezadane Then
+                If uloha.Organizacia.BriletorForma <> eBRILETOR.Ziadne Then
                     If jeMetro Then
                         lVystup.WriteLine("    <free_text_2>Povolení distribuce METRO Cash & Carry SR s.r.o. ,e.č.- 520031100016</free_text_2>")
                     Else
                         lVystup.WriteLine($"    <free_text_2>{EnumHelper.GetDescription(uloha.Organizacia.BriletorForma)} {uloha.Organizacia.Nazov}, e.č.- {uloha.Organizacia.BriletorCislo}</free_text_2>")
                     End If
                 End If
-                If uloha.VlastnaOrganizacia.BriletorForma <> eBriletorForma.Nezadane Then
+                If uloha.VlastnaOrganizacia.BriletorForma <> eBRILETOR.Ziadne Then
                     If jeMetro Then
                         lVystup.WriteLine("    <free_text_3>Povolení prodeje LANREBEX s.r.o. ,e.č.- 500000000001</free_text_3>")
                     Else
@@ -232,7 +232,7 @@ Public Class ExportToXmlBiztalk
                 PridajVystupRiadok(lVystup, "despatch_advice_number", uloha.Cislo.ToString)
                 PridajVystupRiadok(lVystup, "date_of_despatch_advice", uloha.Datum.ToString("yyyy-MM-dd"))
             ElseIf verzia = eBiztalkVerzia.povodna Then
-                If uloha.Tpoh = eTpoh.FA Then
+                If uloha.Tpoh = eTpoh.VE Then
                     PridajVystupRiadok(lVystup, "despatch_advice_number", uloha.Cislo.ToString)
                 ElseIf uloha.Tpoh = eTpoh.PE Then
                     PridajVystupRiadok(lVystup, "despatch_advice_number", DirectCast(uloha, tDokladPEVE).VS)
@@ -326,7 +326,7 @@ Public Class ExportToXmlBiztalk
             End If
             PridajVystupRiadok(lVystup, "country_code", vlastnaOrganizacia?.FakturacnaAdresa?.Stat?.Skratka2)
 
-            If uloha.Tpoh = eTpoh.FA Then
+            If uloha.Tpoh = eTpoh.VE Then
 
                 If verzia = eBiztalkVerzia.ediCisla Then
                     PridajVystupRiadok(lVystup, "variable_symbol", uloha.CisloFa.ToString)
@@ -390,7 +390,7 @@ Public Class ExportToXmlBiztalk
                         PridajVystupRiadok(lVystup, "total_price", ((lPolozkaEco.Vydaj + lPolozkaEco.Prijem) * lPolozkaEco.CenaBezDph).ToStringInvariant(2, 2))
                         PridajVystupRiadok(lVystup, "vat_rate", If(lPolozkaEco.DphSadzba Is Nothing, "", lPolozkaEco.DphSadzba.Percento.ToStringInvariant(0, 0)))
                         lVystup.WriteLine("   <order_number/>")
-                        If uloha.Tpoh = eTpoh.FA Then
+                        If uloha.Tpoh = eTpoh.VE Then
 
                             If verzia = eBiztalkVerzia.ediCisla Then
                                 PridajVystupRiadok(lVystup, "supplier_order_number", uloha.CisloFa.ToString)
@@ -520,7 +520,7 @@ Public Class ExportToXmlBiztalk
     End Sub
 
     Public Sub invoiceHeader(riadokHeader As tDokladFS)
-        If riadokHeader.Tpoh = eTpoh.FA Then
+        If riadokHeader.Tpoh = eTpoh.VE Then
             lXml.SetElementValueByParentPath("//Faktury/Faktura/Hlavicka", "Hlavicka", pocetKodov, 0, "VariabilnySymbol", riadokHeader.CisloFa.ToString)
         ElseIf riadokHeader.Tpoh = eTpoh.PE Then
             lXml.SetElementValueByParentPath("//Faktury/Faktura/Hlavicka", "Hlavicka", pocetKodov, 0, "VariabilnySymbol", DirectCast(riadokHeader, tDokladPEVE).VS)
@@ -572,7 +572,7 @@ Public Class ExportToXmlBiztalk
         lXml.SetElementValueByParentPath("//Faktury/Faktura/Hlavicka/Info", "Info", pocetKodov, 0, "PocetDni", (riadokPartner.DatumSplatnosti - riadokPartner.DatumDanPln).ToString)
         lXml.SetElementValueByParentPath("//Faktury/Faktura/Hlavicka/Info", "Info", pocetKodov, 0, "cObchPripadu", "")
         lXml.SetElementValueByParentPath("//Faktury/Faktura/Hlavicka/Info", "Info", pocetKodov, 0, "cisloKvDPH", riadokPartner.ICDPH)
-        If riadokPartner.Tpoh = eTpoh.FA Then
+        If riadokPartner.Tpoh = eTpoh.VE Then
             lXml.SetElementValueByParentPath("//Faktury/Faktura/Hlavicka/Info", "Info", pocetKodov, 0, "internyVariabilnySymbol", riadokPartner.CisloFa.ToString)
         ElseIf riadokPartner.Tpoh = eTpoh.PE Then
             lXml.SetElementValueByParentPath("//Faktury/Faktura/Hlavicka/Info", "Info", pocetKodov, 0, "internyVariabilnySymbol", DirectCast(riadokPartner, tDokladPEVE).VS)

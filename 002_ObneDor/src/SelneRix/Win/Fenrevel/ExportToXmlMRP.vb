@@ -249,7 +249,7 @@ Public Class ExportToXmlMRP
         Me.lXml.SetElementValueByParentPath("//IssuedInvoices/Invoice/Company", "Company", Me.pocetKodov, 0, "Phone", DirectCast(riadokPartner, tDokladFenrevelShop).Organizacia.TelefonneCislaPreTlac)
         Me.lXml.SetElementValueByParentPath("//IssuedInvoices/Invoice/Company", "Company", Me.pocetKodov, 0, "Email", DirectCast(riadokPartner, tDokladFenrevelShop).Organizacia.Mail?.Cislo)
         ' Only EnumPravnySubjekt.Fyzicka gives "F"; every other value gives "T".
-        Me.lXml.SetElementValueByParentPath("//IssuedInvoices/Invoice/Company", "Company", Me.pocetKodov, 0, "NaturalPerson", If(DirectCast(riadokPartner, tDokladFenrevelShop).Organizacia.PravnySubjekt = EnumPravnySubjekt.Fyzicka, "F", "T"))
+        Me.lXml.SetElementValueByParentPath("//IssuedInvoices/Invoice/Company", "Company", Me.pocetKodov, 0, "NaturalPerson", If(DirectCast(riadokPartner, tDokladFenrevelShop).Organizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický, "F", "T"))
 
 
     End Sub
@@ -365,19 +365,19 @@ Public Class ExportToXmlMRP
         Select Case riadokPayment.FormaUhrady
             Case eFormaUhrady.eBezUhrady
                 Me.lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", Me.pocetKodov, 0, "_typ_paymentType", "draft")
-            Case eFormaUhrady.eHotovost
+            Case eFormaUhrady.HOT
                 Me.lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", Me.pocetKodov, 0, "_typ_paymentType", "cash")
-            Case eFormaUhrady.eDobierka
+            Case eFormaUhrady.DOB
                 Me.lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", Me.pocetKodov, 0, "_typ_paymentType", "delivery")
-            Case eFormaUhrady.eInkaso
+            Case eFormaUhrady.Inkaso
                 Me.lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", Me.pocetKodov, 0, "_typ_paymentType", "encashment")
-            Case eFormaUhrady.eKompenzacia
+            Case eFormaUhrady.ZAP
                 Me.lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", Me.pocetKodov, 0, "_typ_paymentType", "compensation")
             Case eFormaUhrady.eSlozenka
                 Me.lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", Me.pocetKodov, 0, "_typ_paymentType", "postal")
-            Case eFormaUhrady.eZaloha
+            Case eFormaUhrady.ZauctPreddavku
                 Me.lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", Me.pocetKodov, 0, "_typ_paymentType", "advance")
-            Case eFormaUhrady.ePlatobnaKarta
+            Case eFormaUhrady.PlatobnaKarta
                 Me.lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", Me.pocetKodov, 0, "_typ_paymentType", "creditcard")
             Case Else
                 Me.lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", Me.pocetKodov, 0, "_typ_paymentType", "draft")
