@@ -13,8 +13,8 @@ Public Class DodatocneVybavenieObj
         InitializeComponent()
 
         ' Pridajte prípadnú inicializáciu po volaní funkcie Initialize Component().
-        NastavVyberOceneniaPoloziek(_dataTableSposobOcenenia, BLookUpSposobOcenenia, {Data.eSposobOceneniaPoloziekObj.PodlaFaktury, Data.eSposobOceneniaPoloziekObj.PodlaObjednavky}.ToList())
-        NastavVyberZlavovania(_dataTableUplatnenieZliav, BLookUpSposobZliav, {Data.eSposobUplateniaZliav.PodlaFaktury, Data.eSposobUplateniaZliav.PodlaObjednavky}.ToList())
+        NastavVyberOceneniaPoloziek(_dataTableSposobOcenenia, BLookUpSposobOcenenia, {Data.eSposobOceneniaPoloziekObj.PodlaFA, Data.eSposobOceneniaPoloziekObj.PodlaOBJ}.ToList())
+        NastavVyberZlavovania(_dataTableUplatnenieZliav, BLookUpSposobZliav, {Data.eSposobUplateniaZliav.PodlaFA, Data.eSposobUplateniaZliav.PodlaOBJ}.ToList())
     End Sub
 
     Public Sub New(pAplikaciaWin As Fw.Win.AplikaciaWin)
@@ -48,7 +48,7 @@ Public Class DodatocneVybavenieObj
 
             VyberCeny.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             VyberZlavy.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
-            sposobNapojenia = Data.eSposobNapojeniaObj.Pridat
+            sposobNapojenia = Data.eSposobNapojeniaObj.Pripojit
         ElseIf BRadioGroupSposobNapojenia.SelectedIndex = 1 Then
             VyberCeny.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             VyberZlavy.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
@@ -79,9 +79,9 @@ Public Class DodatocneVybavenieObj
         ' bound.
         lookUpEdit.EditValue = 0
         For Each sposob As Data.eSposobOceneniaPoloziekObj In zoznamSposobovOcenenia
-            If sposob = Data.eSposobOceneniaPoloziekObj.PodlaFaktury Then
+            If sposob = Data.eSposobOceneniaPoloziekObj.PodlaFA Then
                 tableSposobOcenenia.Rows.Add(0, "Podľa faktúry")
-            ElseIf sposob = Data.eSposobOceneniaPoloziekObj.PodlaObjednavky Then
+            ElseIf sposob = Data.eSposobOceneniaPoloziekObj.PodlaOBJ Then
                 tableSposobOcenenia.Rows.Add(1, "Podľa objednávky")
             End If
         Next
@@ -105,9 +105,9 @@ Public Class DodatocneVybavenieObj
         End If
         lookUpEdit.EditValue = 0
         For Each sposob As Data.eSposobUplateniaZliav In zoznamUplatnenieZliav
-            If sposob = Data.eSposobUplateniaZliav.PodlaFaktury Then
+            If sposob = Data.eSposobUplateniaZliav.PodlaFA Then
                 tableUplatnenieZliav.Rows.Add(0, "Podľa faktúry")
-            ElseIf sposob = Data.eSposobUplateniaZliav.PodlaObjednavky Then
+            ElseIf sposob = Data.eSposobUplateniaZliav.PodlaOBJ Then
                 tableUplatnenieZliav.Rows.Add(1, "Podľa objednávky")
             End If
         Next
@@ -124,7 +124,7 @@ Public Class DodatocneVybavenieObj
     Public Function DajSposobOneneniaPoloziek() As Data.eSposobOceneniaPoloziekObj
         ' When items are added, pricing is always by order, whatever the hidden lookup holds.
         If BRadioGroupSposobNapojenia.SelectedIndex = 0 Then
-            Return Data.eSposobOceneniaPoloziekObj.PodlaObjednavky
+            Return Data.eSposobOceneniaPoloziekObj.PodlaOBJ
         End If
         Return sposobOcenenia
     End Function
@@ -132,7 +132,7 @@ Public Class DodatocneVybavenieObj
     Public Function DajSposobUplateniaZlavy() As Data.eSposobUplateniaZliav
         ' When items are added, discounts are always by order, whatever the hidden lookup holds.
         If BRadioGroupSposobNapojenia.SelectedIndex = 0 Then
-            Return Data.eSposobUplateniaZliav.PodlaObjednavky
+            Return Data.eSposobUplateniaZliav.PodlaOBJ
         End If
         Return sposobUplatneniaZliav
     End Function
