@@ -15,6 +15,9 @@ Public Enum eGridStatusBar
     ' g002e: 002's GridEfakturyPrijate (the standard bar), GridParameterSkupina ("has none")
     Standard = Moznosti.Predvolene
     NEMA = Moznosti.Skryt
+    ' s14g002k: 002's GridRozvozy (the bar with the row count) and EditRozvozy (no bar)
+    Riadky = Moznosti.Zobrazit
+    Hidden = Moznosti.Skryt
 End Enum
 
 Public Enum PanelStatusBar

@@ -256,11 +256,11 @@ Partial Public Class EditPDFV
             uPanelPredfaktury.NovyDisabled = True
             uPanelPredfaktury.VymazDisabled = True
             uPanelPredfaktury.NechcemNovyDvojklik = True
-            uPanelPredfaktury.InitAsChildEdit(EditObject, NameOf(tDoklad.Predfaktury), GetType(EditODPFV), AplikaciaWin, True, Nothing, True)
+            uPanelPredfaktury.InitAsChildEdit(EditObject, NameOf(tDokladPDFV.Predfaktury), GetType(EditODPFV), AplikaciaWin, True, Nothing, True)
         ElseIf page Is TabPagePrilohy Then
             Dim PanelPrilohy As New uPanelGridFileEcoSun()
             page.AddPanel(PanelPrilohy, LayNew)
-            PanelPrilohy.InitAsChildEdit(EditObject, NameOf(tDoklad.Prilohy), Nothing, AplikaciaWin, True, Nothing, True)
+            PanelPrilohy.InitAsChildEdit(EditObject, NameOf(tDokladPDFV.Prilohy), Nothing, AplikaciaWin, True, Nothing, True)
         ElseIf page Is TabPagePoznamka Then
             Dim RT As New RTFpanel()
             page.AddUserControl(RT, Nothing)
