@@ -216,7 +216,7 @@ Public Enum eFormaUhrady
     <Description("Prevod vopred")> cPrevod_vopred = 114
     ' s13g021c: the Obrirex web order import (021 ImportXMLWebObjObrirex) gives it to payment id "OS"
     <Browsable(False)> <Description("Zahraničná")> Zahranicna = 115
-    ' s14g002k: names of the other data version (002 ExportToXmlMRP: the 'draft' and 'postal' payment types)
+    ' s14g002k: names of the other data version (002 ExportToXmlMRP eBezUhrady/eSlozenka, ExportToXmlPohoda Koncept/Postova_poukazka: the 'draft' and 'postal' payment types)
     <Browsable(False)> <Description("Bez úhrady")> eBezUhrady = 170
     <Browsable(False)> <Description("Složenka")> eSlozenka = 171
 End Enum

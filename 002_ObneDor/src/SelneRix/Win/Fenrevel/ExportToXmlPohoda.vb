@@ -697,23 +697,23 @@ Public Class ExportToXmlPohoda
         lXml.StartPrefixElementText("inv", "inv:paymentType", String.Empty)
         If VePePohoda = "VE" Then
             Select Case CType(riadokPayment, ObneDor.EcoSun.Data.tDokladVE).FormaUhrady
-                Case ObneDor.EcoSun.Data.eFormaUhrady.Koncept
+                Case ObneDor.EcoSun.Data.eFormaUhrady.eBezUhrady
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "draft")
                 Case ObneDor.EcoSun.Data.eFormaUhrady.HOT
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "cash")
-                Case ObneDor.EcoSun.Data.eFormaUhrady.Dobierka
+                Case ObneDor.EcoSun.Data.eFormaUhrady.DOB
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "delivery")
                 Case ObneDor.EcoSun.Data.eFormaUhrady.Inkaso
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "encashment")
-                Case ObneDor.EcoSun.Data.eFormaUhrady.Zapoctom
+                Case ObneDor.EcoSun.Data.eFormaUhrady.ZAP
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "compensation")
                 ' In this path Postova_poukazka is written as "delivery", the same value as
                 ' Dobierka; invoicePayment writes "postal" for it.
-                Case ObneDor.EcoSun.Data.eFormaUhrady.Postova_poukazka
+                Case ObneDor.EcoSun.Data.eFormaUhrady.eSlozenka
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "delivery")
-                Case ObneDor.EcoSun.Data.eFormaUhrady.vFakture
+                Case ObneDor.EcoSun.Data.eFormaUhrady.ZauctPreddavku
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "advance")
-                Case ObneDor.EcoSun.Data.eFormaUhrady.Kartou
+                Case ObneDor.EcoSun.Data.eFormaUhrady.PlatobnaKarta
                     lXml.PrefixElementHodnotaText("inv", "typ:paymentType", String.Empty, "creditcard")
 
 
@@ -801,13 +801,13 @@ Public Class ExportToXmlPohoda
                     lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "none")
                 Else
                     Select Case polozkaFa.DphSadzba.TypDph
-                        Case ObneDor.EcoSun.Data.eDphTyp.Neistotne
+                        Case ObneDor.EcoSun.Data.eDphTyp.Nulová
                             lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, "0")
                             lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "none")
                             '<inv:payVAT>false</inv:payVAT>
                             ' <inv:rateVAT>none</inv:rateVAT> <!-- Nezakladna sadzba -->
                         Case ObneDor.EcoSun.Data.eDphTyp.Znížená
-                            If polozkaFa.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.DruhaZnizena Then
+                            If polozkaFa.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.Druhá Then
                                 lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, polozkaFa.DphSadzba.Percento.ToString("00"))
                                 lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "third")
                                 '<inv:percentVAT>33.33</inv:percentVAT> <!--druha znizena sadzba-->
@@ -836,13 +836,13 @@ Public Class ExportToXmlPohoda
                         lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "none")
                     Else
                         Select Case polozkaFa.DphSadzba.TypDph
-                            Case ObneDor.EcoSun.Data.eDphTyp.Neistotne
+                            Case ObneDor.EcoSun.Data.eDphTyp.Nulová
                                 lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, "0")
                                 lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "none")
                                 '<inv:payVAT>false</inv:payVAT>
                                 ' <inv:rateVAT>none</inv:rateVAT> <!-- Nezakladna sadzba -->
                             Case ObneDor.EcoSun.Data.eDphTyp.Znížená
-                                If polozkaFa.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.DruhaZnizena Then
+                                If polozkaFa.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.Druhá Then
                                     lXml.PrefixElementHodnotaText("inv", "inv:percentVAT", String.Empty, polozkaFa.DphSadzba.Percento.ToString("00"))
                                     lXml.PrefixElementHodnotaText("inv", "inv:rateVAT", String.Empty, "third")
                                     '<inv:percentVAT>33.33</inv:percentVAT> <!--druha znizena sadzba-->
@@ -877,7 +877,7 @@ Public Class ExportToXmlPohoda
                     lXml.PrefixElementHodnotaText("inv", "typ:priceVAT", String.Empty, "0")
                     lXml.PrefixElementHodnotaText("inv", "typ:priceSum", String.Empty, polozkaFa.SpoluBezDPH.ToStringInvariant(3, 3))
                 Else
-                    If polozkaFa.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
+                    If polozkaFa.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Nulová Then
 
                         lXml.PrefixElementHodnotaText("inv", "typ:priceVAT", String.Empty, "0")
                         lXml.PrefixElementHodnotaText("inv", "typ:priceSum", String.Empty, polozkaFa.SpoluBezDPH.ToStringInvariant(3, 3))
@@ -898,7 +898,7 @@ Public Class ExportToXmlPohoda
                         lXml.PrefixElementHodnotaText("inv", "typ:priceVAT", String.Empty, "0")
                         lXml.PrefixElementHodnotaText("inv", "typ:priceSum", String.Empty, polozkaFa.SpoluBezDPH.ToStringInvariant(3, 3))
                     Else
-                        If polozkaFa.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
+                        If polozkaFa.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Nulová Then
 
                             lXml.PrefixElementHodnotaText("inv", "typ:priceVAT", String.Empty, "0")
                             lXml.PrefixElementHodnotaText("inv", "typ:priceSum", String.Empty, polozkaFa.SpoluBezDPH.ToStringInvariant(3, 3))
@@ -948,7 +948,7 @@ Public Class ExportToXmlPohoda
                         End If
 
                     Else
-                        If polozkaFa.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
+                        If polozkaFa.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Nulová Then
                             If polozkaFa.CmCenaDph <> 0 Then
                                 lXml.PrefixElementHodnotaText("inv", "typ:priceVAT", String.Empty, "0")
                             Else
@@ -1004,7 +1004,7 @@ Public Class ExportToXmlPohoda
                             End If
 
                         Else
-                            If polozkaFa.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
+                            If polozkaFa.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Nulová Then
                                 If polozkaFa.CmCenaDph <> 0 Then
                                     lXml.PrefixElementHodnotaText("inv", "typ:priceVAT", String.Empty, "0")
                                 Else
@@ -1618,21 +1618,21 @@ Public Class ExportToXmlPohoda
         If VePePohoda = "VE" Then
             lXml.AddElementByParentIndex("_inv_invoiceHeader", "_inv_paymentType", pocetKodov)
             Select Case CType(riadokPayment, ObneDor.EcoSun.Data.tDokladVE).FormaUhrady
-                Case ObneDor.EcoSun.Data.eFormaUhrady.Koncept
+                Case ObneDor.EcoSun.Data.eFormaUhrady.eBezUhrady
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "draft")
                 Case ObneDor.EcoSun.Data.eFormaUhrady.HOT
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "cash")
-                Case ObneDor.EcoSun.Data.eFormaUhrady.Dobierka
+                Case ObneDor.EcoSun.Data.eFormaUhrady.DOB
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "delivery")
                 Case ObneDor.EcoSun.Data.eFormaUhrady.Inkaso
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "encashment")
-                Case ObneDor.EcoSun.Data.eFormaUhrady.Zapoctom
+                Case ObneDor.EcoSun.Data.eFormaUhrady.ZAP
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "compensation")
-                Case ObneDor.EcoSun.Data.eFormaUhrady.Postova_poukazka
+                Case ObneDor.EcoSun.Data.eFormaUhrady.eSlozenka
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "postal")
-                Case ObneDor.EcoSun.Data.eFormaUhrady.vFakture
+                Case ObneDor.EcoSun.Data.eFormaUhrady.ZauctPreddavku
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "advance")
-                Case ObneDor.EcoSun.Data.eFormaUhrady.Kartou
+                Case ObneDor.EcoSun.Data.eFormaUhrady.PlatobnaKarta
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "creditcard")
                 Case Else
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "draft")
@@ -1718,11 +1718,11 @@ Public Class ExportToXmlPohoda
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "none")
                 Else
                     Select Case polozka.DphSadzba.TypDph
-                        Case ObneDor.EcoSun.Data.eDphTyp.Neistotne
+                        Case ObneDor.EcoSun.Data.eDphTyp.Nulová
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", "0")
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "none")
                         Case ObneDor.EcoSun.Data.eDphTyp.Znížená
-                            If polozka.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.DruhaZnizena Then
+                            If polozka.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.Druhá Then
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", polozka.DphSadzba.Percento.ToString("00"))
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "third")
                             Else
@@ -1744,11 +1744,11 @@ Public Class ExportToXmlPohoda
                         lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "none")
                     Else
                         Select Case polozka.DphSadzba.TypDph
-                            Case ObneDor.EcoSun.Data.eDphTyp.Neistotne
+                            Case ObneDor.EcoSun.Data.eDphTyp.Nulová
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", "0")
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "none")
                             Case ObneDor.EcoSun.Data.eDphTyp.Znížená
-                                If polozka.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.DruhaZnizena Then
+                                If polozka.DphSadzba.Uroven = ObneDor.EcoSun.Data.eDphUroven.Druhá Then
                                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_percentVAT", polozka.DphSadzba.Percento.ToString("00"))
                                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, riadok, "_inv_rateVAT", "third")
                                 Else
@@ -1773,7 +1773,7 @@ Public Class ExportToXmlPohoda
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceVAT", "0")
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceSum", polozka.SpoluBezDPH.ToStringInvariant(3, 3))
                 Else
-                    If polozka.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
+                    If polozka.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Nulová Then
                         lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceVAT", "0")
                         lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceSum", polozka.SpoluBezDPH.ToStringInvariant(3, 3))
                     Else
@@ -1792,7 +1792,7 @@ Public Class ExportToXmlPohoda
                         lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceVAT", "0")
                         lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceSum", polozka.SpoluBezDPH.ToStringInvariant(3, 3))
                     Else
-                        If polozka.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
+                        If polozka.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Nulová Then
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceVAT", "0")
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_homeCurrency", "_inv_homeCurrency", indexPolozky, riadok, "_typ_priceSum", polozka.SpoluBezDPH.ToStringInvariant(3, 3))
                         Else
@@ -1833,7 +1833,7 @@ Public Class ExportToXmlPohoda
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_foreignCurrency", "_inv_foreignCurrency", indexPolozky, riadok, "_typ_priceSum", polozka.SpoluBezDPH.ToStringInvariant(3, 3))
                         End If
                     Else
-                        If polozka.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
+                        If polozka.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Nulová Then
                             If polozka.CmCenaDph <> 0 Then
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_foreignCurrency", "_inv_foreignCurrency", indexPolozky, riadok, "_typ_priceVAT", "0")
                             Else
@@ -1882,7 +1882,7 @@ Public Class ExportToXmlPohoda
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_foreignCurrency", "_inv_foreignCurrency", indexPolozky, riadok, "_typ_priceSum", polozka.SpoluBezDPH.ToStringInvariant(3, 3))
                             End If
                         Else
-                            If polozka.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Neistotne Then
+                            If polozka.DphSadzba.TypDph = ObneDor.EcoSun.Data.eDphTyp.Nulová Then
                                 If polozka.CmCenaDph <> 0 Then
                                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem/_inv_foreignCurrency", "_inv_foreignCurrency", indexPolozky, riadok, "_typ_priceVAT", "0")
                                 Else
