@@ -416,28 +416,28 @@ Namespace EcoSun.Win.Fenrevel
             lXml.AddElementByParentIndex("_inv_invoiceHeader", "_inv_paymentType", pocetKodov)
             ' Prevod and any form of payment not listed below both map to "draft".
             Select Case riadokPayment.FormaUhrady
-                Case eFormaUhrady.Prevod
+                Case eFormaUhrady.PP
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "draft")
 
                 Case eFormaUhrady.HOT
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "cash")
 
-                Case eFormaUhrady.Dobierkou
+                Case eFormaUhrady.DOB
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "delivery")
 
                 Case eFormaUhrady.Postou
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "encashment")
 
-                Case eFormaUhrady.Zapocet
+                Case eFormaUhrady.ZAP
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "compensation")
 
-                Case eFormaUhrady.Gold
+                Case eFormaUhrady.eSlozenka
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "postal")
 
-                Case eFormaUhrady.Poukazka
+                Case eFormaUhrady.ZauctPreddavku
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "advance")
 
-                Case eFormaUhrady.KartouDlznou
+                Case eFormaUhrady.PlatobnaKarta
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "creditcard")
 
                 Case Else
@@ -475,19 +475,19 @@ Namespace EcoSun.Win.Fenrevel
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, indexSadzby, "_inv_rateVAT", "none")
                 Else
                     Select Case dphPolozka.DphSadzba.TypDph
-                        Case eDphTyp.Oslobodeny
+                        Case eDphTyp.Nulová
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, indexSadzby, "_inv_rateVAT", "none")
 
-                        Case eDphTyp.StredniSadzba
+                        Case eDphTyp.Znížená
                             ' The middle rate maps to "third" only at the public-transport level
                             ' and to "low" at any other level.
-                            If dphPolozka.DphSadzba.Uroven = eDphUroven.VerejnaDoprava Then
+                            If dphPolozka.DphSadzba.Uroven = eDphUroven.Druhá Then
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, indexSadzby, "_inv_rateVAT", "third")
                             Else
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, indexSadzby, "_inv_rateVAT", "low")
                             End If
 
-                        Case eDphTyp.VyssiSadzba
+                        Case eDphTyp.Základná
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, indexSadzby, "_inv_rateVAT", "high")
 
                     End Select
@@ -616,17 +616,17 @@ Namespace EcoSun.Win.Fenrevel
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, indexSadzby, "_inv_rateVAT", "none")
                 Else
                     Select Case dphPolozka.DphSadzba.TypDph
-                        Case eDphTyp.Oslobodeny
+                        Case eDphTyp.Nulová
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, indexSadzby, "_inv_rateVAT", "none")
 
-                        Case eDphTyp.StredniSadzba
-                            If dphPolozka.DphSadzba.Uroven = eDphUroven.VerejnaDoprava Then
+                        Case eDphTyp.Znížená
+                            If dphPolozka.DphSadzba.Uroven = eDphUroven.Druhá Then
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, indexSadzby, "_inv_rateVAT", "third")
                             Else
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, indexSadzby, "_inv_rateVAT", "low")
                             End If
 
-                        Case eDphTyp.VyssiSadzba
+                        Case eDphTyp.Základná
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_inv_invoice/_inv_invoiceDetail/_inv_invoiceItem", "_inv_invoiceItem", indexPolozky, indexSadzby, "_inv_rateVAT", "high")
 
                     End Select
