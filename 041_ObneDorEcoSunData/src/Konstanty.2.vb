@@ -1169,6 +1169,10 @@ Public Enum eTypKarty
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> RegistrovanyTovar = 40
     <System.ComponentModel.Browsable(False)> Komodita = 41
+    ' s14g002k: names of the other data version 002's ExportToXmlOrionVEF sorts item lines by (services, note lines)
+    <System.ComponentModel.Browsable(False)> Sluzba = 170
+    <System.ComponentModel.Browsable(False)> SluzbaVV = 171
+    <System.ComponentModel.Browsable(False)> Poznamka = 172
 End Enum
 
 Public Enum eTypMJ
