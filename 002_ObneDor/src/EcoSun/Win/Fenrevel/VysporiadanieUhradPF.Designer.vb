@@ -123,7 +123,7 @@ Partial Class VysporiadanieUhradPF
         Me.GridColumnUhrada.Caption = "Úhrada na PF"
         Me.GridColumnUhrada.DisplayFormat.FormatString = "n2"
         Me.GridColumnUhrada.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.GridColumnUhrada.FieldName = "Uhrada.Uhrada"
+        Me.GridColumnUhrada.FieldName = "Payment.Uhrada"
         Me.GridColumnUhrada.Name = "GridColumnUhrada"
         Me.GridColumnUhrada.OptionsColumn.AllowEdit = False
         Me.GridColumnUhrada.Visible = True
@@ -133,7 +133,7 @@ Partial Class VysporiadanieUhradPF
         'GridColumnMena
         '
         Me.GridColumnMena.Caption = "Mena"
-        Me.GridColumnMena.FieldName = "Uhrada.Mena.KodMeny"
+        Me.GridColumnMena.FieldName = "Payment.Mena.KodMeny"
         Me.GridColumnMena.Name = "GridColumnMena"
         Me.GridColumnMena.OptionsColumn.AllowEdit = False
         Me.GridColumnMena.Visible = True
@@ -145,7 +145,7 @@ Partial Class VysporiadanieUhradPF
         Me.GridColumnUhradaNaPfvCM.Caption = "Úhrada na PF v CM"
         Me.GridColumnUhradaNaPfvCM.DisplayFormat.FormatString = "n2"
         Me.GridColumnUhradaNaPfvCM.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.GridColumnUhradaNaPfvCM.FieldName = "Uhrada.CmUhrada"
+        Me.GridColumnUhradaNaPfvCM.FieldName = "Payment.CmUhrada"
         Me.GridColumnUhradaNaPfvCM.Name = "GridColumnUhradaNaPfvCM"
         Me.GridColumnUhradaNaPfvCM.OptionsColumn.AllowEdit = False
         Me.GridColumnUhradaNaPfvCM.Visible = True
@@ -157,7 +157,7 @@ Partial Class VysporiadanieUhradPF
         Me.GridColumnKurz.Caption = "Kurz"
         Me.GridColumnKurz.DisplayFormat.FormatString = "n3"
         Me.GridColumnKurz.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.GridColumnKurz.FieldName = "Uhrada.Kurz"
+        Me.GridColumnKurz.FieldName = "Payment.Kurz"
         Me.GridColumnKurz.Name = "GridColumnKurz"
         Me.GridColumnKurz.OptionsColumn.AllowEdit = False
         Me.GridColumnKurz.Visible = True
@@ -200,7 +200,7 @@ Partial Class VysporiadanieUhradPF
         'GridColumnKolko
         '
         Me.GridColumnKolko.Caption = "Nová úhrada"
-        Me.GridColumnKolko.FieldName = "Kolko"
+        Me.GridColumnKolko.FieldName = "Amount"
         Me.GridColumnKolko.Name = "GridColumnKolko"
         Me.GridColumnKolko.Visible = True
         Me.GridColumnKolko.VisibleIndex = 9
@@ -209,7 +209,7 @@ Partial Class VysporiadanieUhradPF
         'GridColumnCmKolko
         '
         Me.GridColumnCmKolko.Caption = "Nová úhrada v CM"
-        Me.GridColumnCmKolko.FieldName = "CmKolko"
+        Me.GridColumnCmKolko.FieldName = "CmAmount"
         Me.GridColumnCmKolko.Name = "GridColumnCmKolko"
         Me.GridColumnCmKolko.Visible = True
         Me.GridColumnCmKolko.VisibleIndex = 10

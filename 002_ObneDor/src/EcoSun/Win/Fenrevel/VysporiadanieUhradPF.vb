@@ -49,8 +49,8 @@ Public Class VysporiadanieUhradPF
 
         BGridControlZoznam.BeginUpdate()
 
-        Dim ColumnKolko = BGridViewZoznam.Columns.ColumnByFieldName("Kolko")
-        Dim ColumnCMKolko = BGridViewZoznam.Columns.ColumnByFieldName("CmKolko")
+        Dim ColumnKolko = BGridViewZoznam.Columns.ColumnByFieldName("Amount")
+        Dim ColumnCMKolko = BGridViewZoznam.Columns.ColumnByFieldName("CmAmount")
 
         ' Repositorna kolko
         RepositoryKolko.Name = "RICE_" & ColumnKolko.FieldName.Replace(".", "_")
@@ -117,12 +117,12 @@ Public Class VysporiadanieUhradPF
         pChyba = String.Empty
         For Each VysporiadanieUhrad In Zoznam
             If VysporiadanieUhrad.Doklad.CudziaMena Then
-                If Not ValidaciaUhrady(VysporiadanieUhrad.CmKolko, VysporiadanieUhrad.CmZostava) Then
+                If Not ValidaciaUhrady(VysporiadanieUhrad.CmAmount, VysporiadanieUhrad.CmZostava) Then
                     pChyba = "Suma úhrad v CM je vyššia ako prijatá úhrada v CM na predfaktúre."
                     Exit For
                 End If
             Else
-                If Not ValidaciaUhrady(VysporiadanieUhrad.Kolko, VysporiadanieUhrad.Zostava) Then
+                If Not ValidaciaUhrady(VysporiadanieUhrad.Amount, VysporiadanieUhrad.Zostava) Then
                     pChyba = "Suma úhrad je vyššia ako prijatá úhrada na predfaktúre."
                     Exit For
                 End If
@@ -190,7 +190,7 @@ Public Class VysporiadanieUhradPF
 
         ' Editing the domestic amount recalculates the CM amount with the payment's rate. e.Cancel
         ' is never set, so the entry is always accepted here. The limits are checked only on OK.
-        row.CmKolko = PrepoctyOasis.DajCenuZTuzemskej(newKolko, row.Uhrada.Kurz, ObneDor.Fw.Data.eZaokruhlenie.Matematicky)
+        row.CmAmount = PrepoctyOasis.DajCenuZTuzemskej(newKolko, row.Payment.Kurz, ObneDor.Fw.Data.eZaokruhlenie.Matematicky)
     End Sub
 
     Private WithEvents RepositoryCmKolko As New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
@@ -202,7 +202,7 @@ Public Class VysporiadanieUhradPF
 
         ' This is the reverse of the domestic editor. Each editor overwrites the other amount, so
         ' the value edited last wins.
-        row.Kolko = PrepoctyOasis.DajCenuZoZahranicnej(newKolko, row.Uhrada.Kurz, ObneDor.Fw.Data.eZaokruhlenie.Matematicky)
+        row.Amount = PrepoctyOasis.DajCenuZoZahranicnej(newKolko, row.Payment.Kurz, ObneDor.Fw.Data.eZaokruhlenie.Matematicky)
     End Sub
 
 #End Region
