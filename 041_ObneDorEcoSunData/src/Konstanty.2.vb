@@ -254,6 +254,7 @@ Public Enum eTypZbernyDoklad
     <System.ComponentModel.Browsable(False)> ZberHF = 70
     <System.ComponentModel.Browsable(False)> ZberVoVŠeobecný = 71
     <System.ComponentModel.Browsable(False)> Pevny = 72
+    <System.ComponentModel.Browsable(False)> VP = 73
 End Enum
 
 Public Enum eTypZbernaPolozka
