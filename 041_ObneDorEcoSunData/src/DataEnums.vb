@@ -265,6 +265,8 @@ Public Enum eCharakterKarty
     ' s14g002l: names of the other data version the catalogue-card side (002 SpolfunOasis: service items) uses
     <System.ComponentModel.Browsable(False)> SLUZBA_OS = 44
     <System.ComponentModel.Browsable(False)> SLUZBA_TRANSPORT = 45
+    ' s14g002k: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> Material = 49
 End Enum
 
 #End Region

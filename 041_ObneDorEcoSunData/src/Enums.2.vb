@@ -219,6 +219,9 @@ Public Enum eFormaUhrady
     <Description("Prevod vopred")> cPrevod_vopred = 114
     ' s13g021c: the Obrirex web order import (021 ImportXMLWebObjObrirex) gives it to payment id "OS"
     <Browsable(False)> <Description("Zahraničná")> Zahranicna = 115
+    ' s14g002k: names of the other data version (002 ExportToXmlMRP eBezUhrady/eSlozenka, ExportToXmlPohoda Koncept/Postova_poukazka: the 'draft' and 'postal' payment types)
+    <Browsable(False)> <Description("Bez úhrady")> eBezUhrady = 170
+    <Browsable(False)> <Description("Složenka")> eSlozenka = 171
 End Enum
 Public Enum eFormaUhradyOrg
     ''' <summary>
@@ -252,6 +255,10 @@ Public Enum eDphTyp
     ' Names another version of the program uses (014 r5f callers).
     DphTuz = 400
     MaloobchodPF = 500
+    ' s14g002k: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> Vypocitane0 = 670
+    <System.ComponentModel.Browsable(False)> Vypocitane = 671
+    <System.ComponentModel.Browsable(False)> OsobitnaSadzba = 672
 End Enum
 
 ''' <summary> Hladina DPH v tabuľke </summary>
@@ -360,6 +367,8 @@ Public Enum eEmailExp1
     <Description("E-mail o expedícii odoslaný")> ExpediaciaOdoslany = 3
     <Description("Fa vytvorená")> FaVytvorena = 4
     <Description("E-mail s FA odoslaný")> PDFFaOdoslany = 5
+    ' s14g002k: names of the other data version the document windows (002, issue 23) use
+    <Description("Uhradená")> Uhradena = 6
 End Enum
 
 Public Enum eIsDocKarta
@@ -495,6 +504,8 @@ Public Enum eDphVypocet
     <Browsable(False)> <Description("Z ceny s DPH, DPH nepočítať")> zCenyDphNepocitat = 90
     ' s13g021c: the Obrirex web order import (021 ImportXMLWebObjObrirex) names it for its orders
     <Browsable(False)> <Description("Prepočet na cenu vrátane poukazov")> VypocetJePrepocetNaCenuVratanePoukazy = 100
+    ' s14g002k: names of the other data version the document windows (002, issue 23) use
+    <Browsable(False)> Evidencny = 170
 End Enum
 
 Public Enum eDmvZmenaSadzbyPreKategoriu

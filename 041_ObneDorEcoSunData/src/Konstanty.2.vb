@@ -250,6 +250,11 @@ Public Enum eTypZbernyDoklad
     <System.ComponentModel.Browsable(False)> PrijemkovaZberna = 32
     ' s13g021c: a delivery note collected, with others, into one collective invoice (021 GenerovanieZbernychFaktur)
     <System.ComponentModel.Browsable(False)> ViacDoklJedenaZbernaFa = 33
+    ' s14g002k: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> ZberHF = 70
+    <System.ComponentModel.Browsable(False)> ZberVoVŠeobecný = 71
+    <System.ComponentModel.Browsable(False)> Pevny = 72
+    <System.ComponentModel.Browsable(False)> VP = 73
 End Enum
 
 Public Enum eTypZbernaPolozka
@@ -1181,6 +1186,10 @@ Public Enum eTypKarty
     ' s14g002j: card kinds of the other data version 002's EditKartaKomponent names (the ambulant price is offered for them)
     <System.ComponentModel.Browsable(False)> Surovina = 70
     <System.ComponentModel.Browsable(False)> ExterneSluzby = 71
+    ' s14g002k: names of the other data version 002's ExportToXmlOrionVEF sorts item lines by (services, note lines)
+    <System.ComponentModel.Browsable(False)> Sluzba = 170
+    <System.ComponentModel.Browsable(False)> SluzbaVV = 171
+    <System.ComponentModel.Browsable(False)> Poznamka = 172
 End Enum
 
 Public Enum eTypMJ
@@ -1337,4 +1346,10 @@ Public Enum eTpoh
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Prevod")> Prevod = 950
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Predaj")> Predaj = 951
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("PredchoziObdobi")> PredchoziObdobi = 952
+    ' s14g002k: names of the other data version the document windows (002, issue 23) use
+    <System.ComponentModel.Browsable(False)> otocenaPokladnica = 1170
+    <System.ComponentModel.Browsable(False)> zostatocnaPokladnica = 1171
+    <System.ComponentModel.Browsable(False)> NA_ROZVOZ = 1172
+    <System.ComponentModel.Browsable(False)> PEZA = 1174
+    <System.ComponentModel.Browsable(False)> OP = 1175
 End Enum
