@@ -7,7 +7,7 @@ Public Class VtzNedostatokTesty
 
     ''' <summary>
     ''' The module's windows registered and "PHP" opened as in VtzOknaTesty. In the grid, Nový opens EditPHPV3; the user
-    ''' enters the register number, organization, responsible person and type and presses Uložiť. In the inspections
+    ''' enters the register number, organization, responsible person, the two dates and the type and presses Uložiť. In the inspections
     ''' panel, Nový opens EditPrehliadka: the user ticks Dokončená, enters the date and presses Uložiť a zavrieť. The
     ''' defects' Nový is on only when the form opens on a done inspection: the user opens it again (Oprava); in its
     ''' defects panel Nový opens EditNedostatok, where the user picks the defect's kind, writes its text and presses
@@ -40,6 +40,10 @@ Public Class VtzNedostatokTesty
                                 Zadaj(f, "BTextEditEvidCislo", "PHP-0077")
                                 Zadaj(f, "BGridLookUpEditXnoOrganizacia", f.EditUnitOfWork.FindObject(GetType(tOrganizacia), CriteriaOperator.Parse("Nazov = ?", "Obecný úrad Sliač")))
                                 Zadaj(f, "BLookUpEditXnoZodpovedny", New XPCollection(Of Fw.Data.tUzivatel)(f.EditUnitOfWork).First())
+                                ' The dates are on the technical parameters' tab: the user clicks it first.
+                                Karta(f, "BLayoutControlGroup1")
+                                Zadaj(f, "BDateEditDatumZaradenia", New Date(2026, 1, 12))
+                                Zadaj(f, "BDateEditDatumVyroby", New Date(2025, 9, 30))
                                 Zadaj(f, "BLookUpEditXnoDruhZariadenia", f.EditUnitOfWork.FindObject(GetType(tDruhZariadeniaPHP), CriteriaOperator.Parse("Popis = ?", "Snehový 5 kg")))
                                 f.BarButtonItemUloz.PerformClick()
                                 Dim prehliadky = Prvok(Of uPanelGrid)(f, "UPanelGridPrehliadky1")
@@ -101,6 +105,17 @@ Public Class VtzNedostatokTesty
         editor.EditValue = hodnota
         For Each b As Binding In editor.DataBindings
             b.WriteValue()
+        Next
+    End Sub
+
+    ''' <summary>Selects the tab page of the form's layout, as the user clicks its header (the page's editors come up).</summary>
+    Private Shared Sub Karta(f As Form, stranka As String)
+        For Each lc In f.Controls.Find("BLayoutControl1", True).OfType(Of DevExpress.XtraLayout.LayoutControl)()
+            Dim strana = lc.Items.OfType(Of DevExpress.XtraLayout.LayoutGroup)().FirstOrDefault(Function(i) i.Name = stranka)
+            If strana Is Nothing Then Continue For
+            lc.Items.OfType(Of DevExpress.XtraLayout.TabbedGroup)().First(Function(t) t.TabPages.Contains(strana)).SelectedTabPage = strana
+            Application.DoEvents()
+            Return
         Next
     End Sub
 
