@@ -30,6 +30,8 @@ Public Class VtzNedostatokTesty
                         End Using
                         s.AppData.SpolocneAppData.Moduly.Vtz = True
                         s.AppData.Nastavenia.Global.VtzModulyPrehliadky = True
+                        ' The defects' tab, which the settings window (014 parVtzModuly, "Nedostatky") switches on.
+                        s.AppData.Nastavenia.Global.VtzModulyNedostatky = True
                         MostikyWinEcosun.Instance.MostikVtz.InicializujEditForm(s.AppData)
                         If Not bMDIMain.Okna.ContainsKey("BarVTZAgendyPHP") Then MostikyWinEcosun.Instance.MostikVtz.InitMdiOkna(s.AppWin)
                         okno.ClickSpustForm(New DevExpress.XtraBars.ItemClickEventArgs(New DevExpress.XtraBars.BarButtonItem() With {.Name = "BarVTZAgendyPHP"}, Nothing))
