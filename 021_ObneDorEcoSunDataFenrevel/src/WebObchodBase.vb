@@ -39,6 +39,17 @@ Public MustInherit Class WebObchodBase
         End Try
     End Sub
 
+    ''' <summary>The same log line without a shop instance (WebObchodShoptet's Shared state export after a document's
+    ''' state changes writes through it); the line has no shop-code prefix. s14g021e</summary>
+    Public Shared Sub LogZapis(pAde As AplikaciaDataEcosun, pText As String)
+        Try
+            Dim subor As String = Path.Combine(pAde.Cesty.LogDir, "WebObchod.log")
+            File.AppendAllText(subor, $"{Now:yyyy-MM-dd HH:mm:ss} {pText}{Environment.NewLine}")
+        Catch ex As Exception
+            Debug.WriteLine(ex.Message)
+        End Try
+    End Sub
+
     Protected Sub VyvolajUdalostZaciatok(pCelkom As Integer)
         RaiseEvent Zaciatok(pCelkom)
     End Sub

@@ -105,7 +105,7 @@ Partial Public Class WebObchodShoptet
         Dim vysledok As Boolean = True
 
         Dim zapisLog As TextHandler(Of String) = Sub(pRadka As String)
-                                                     LogZapis(pRadka)
+                                                     LogZapis(ade, pRadka)
                                                  End Sub
 
         If obj Is Nothing Then
@@ -122,7 +122,7 @@ Partial Public Class WebObchodShoptet
 
             ' Only the first matching Shoptet shop is used.
             Dim objWebObchod = New XPQuery(Of tWebObchod)(uow) _
-                .Where(Function(w) w.Typ = eWebObchodTyp.Shoptet AndAlso w.TypSpracovania = eWebObchodTypSpracovania.XML_CartID AndAlso
+                .Where(Function(w) w.Typ = eWebObchodTyp.Shoptet AndAlso w.TypSpracovania = eWebObchodTypSpracovania.StavyObjednavok AndAlso
                         w.StavyObjExportovatPoZmeneStavuObj) _
                 .FirstOrDefault
 
@@ -167,7 +167,7 @@ Partial Public Class WebObchodShoptet
             End If
             zapisLog(sprava)
 
-            tWebObchodUdalost.Wrapper_NastavVysledok_ExportStavovObj(udalost, eWebObchodUdalostImportStavu.AutomatickyExportStavov, chyba.IsNotEmpty, sprava)
+            tWebObchodUdalost.Wrapper_NastavVysledok_ExportStavovObj(udalost, If(chyba.IsEmpty, 1, 0), chyba.IsNotEmpty, sprava)
             tWebObchodUdalost.Wrapper_Koniec(udalost)
         End Using
 

@@ -74,7 +74,7 @@ Partial Public Class WebObchodShoptet
             End If
 
             ' A selection in an open grid takes precedence over the configured scope.
-            If IsNotEmpty(WebZaznam.KartyVyberV2) Then
+            If ExtensionsString.IsNotEmpty(WebZaznam.KartyVyberV2) Then
                 Dim oForm As Form = Application.OpenForms(WebZaznam.KartyVyberV2)
                 Dim vyplneneKartySAV2 As uPanelGrid
                 Dim vybraneOid As List(Of Guid)
@@ -94,11 +94,11 @@ Partial Public Class WebObchodShoptet
 
                 Select Case WebZaznam.KartyVyber
                     Case eTypVyberu.KusovaEvidencia
-                        listKarty = listKarty.Where(Function(w) w(0).Katalog.KusovaEvidencia).ToList
+                        listKarty = listKarty.Where(Function(w) w(0).Katalog.MaVyrobneCisla).ToList
                     Case eTypVyberu.BezKusovejEvidencie
-                        listKarty = listKarty.Where(Function(w) w(0).Katalog.KusovaEvidencia = False).ToList
+                        listKarty = listKarty.Where(Function(w) w(0).Katalog.MaVyrobneCisla = False).ToList
                     Case eTypVyberu.Posledny
-                        Dim poslednyExport = WebZaznam.KartyPoslednyExport
+                        Dim poslednyExport = WebZaznam.KartyPoslednaExportovanaKarta
                         ' Only entries whose first card is the last exported card are kept.
                         listKarty = listKarty.Where(Function(hpe) hpe(0).Oid = poslednyExport).ToList
                 End Select
@@ -132,10 +132,10 @@ Partial Public Class WebObchodShoptet
 
             If existujuVarianty Then
                 If WebZaznam.KartyExportovatSkupinoveKartyAkoVarianty Then
-                    kartaVariantRodic = jedinecna.Where(Function(k) k.Katalog.KusovaEvidencia = False).FirstOrDefault
+                    kartaVariantRodic = jedinecna.Where(Function(k) k.Katalog.MaVyrobneCisla = False).FirstOrDefault
                     kartaVariantVarianty = From k In kartyNaExport Where k.Katalog.SkupinovaOid = kartaVariantRodic.Katalog.Oid
                 Else
-                    kartaVariantRodic = jedinecna.Where(Function(k) k.Katalog.KusovaEvidencia = False).FirstOrDefault
+                    kartaVariantRodic = jedinecna.Where(Function(k) k.Katalog.MaVyrobneCisla = False).FirstOrDefault
                     kartaVariantVarianty = From k In kartyNaExport Where k.Katalog.VariantTyp = eVariantTyp.[Variant] AndAlso k.VariantRodic Is kartaVariantRodic
                 End If
             End If

@@ -1190,6 +1190,9 @@ Public Enum eTypKarty
     <System.ComponentModel.Browsable(False)> Sluzba = 170
     <System.ComponentModel.Browsable(False)> SluzbaVV = 171
     <System.ComponentModel.Browsable(False)> Poznamka = 172
+    ' s14g021e: the other data version's credit/debit amount cards; 021's Shoptet feed writes them as gift_certificate/service
+    <System.ComponentModel.Browsable(False)> CastkaKreditovaYYY = 173
+    <System.ComponentModel.Browsable(False)> CastkaDebetovaXXX = 174
 End Enum
 
 Public Enum eTypMJ
