@@ -389,7 +389,7 @@ Partial Public Class WebObchodVFP
 
       ' The customer discount is used only when it is set per document and applied to item
       ' prices. A zero discount adds the same price again.
-      If NastavenieGl.OdberatelskaZlavaNaDoklad AndAlso NastavenieGl.UplatnenieOdbZlavy = eUplatnenieOdberZlavy.NaZaklPolozky Then
+      If NastavenieGl.OdberatelskaZlavaNaDoklad AndAlso NastavenieGl.UplatnenieOdbZlavy = eUplatnenieOdberZlavy.Zlava_automaticky Then
         NajlepsiaCena = PrepoctyOasis.VypocitajZlavuNaCene(NajlepsiaCena, pOrganizacia.Zlava, MaskaCeny)
         Ceny.Add(NajlepsiaCena)
       End If
