@@ -8,7 +8,6 @@ Namespace EcoSun.Win.Pam
 Partial Public Class TlacakELDP
     Inherits TlacakEcoSun
 
-    Private Const UPtel As Int32 = 10
 
     ''' <summary>
     ''' Every saved field must be listed here, because a field left out keeps the working

@@ -190,7 +190,7 @@ Namespace EcoSun.Win.Pam
         ''' class value stays. Nadpis1 for Obdobie 3 reads "Účtovné obdobie : 3 / " followed by the
         ''' application year.
         ''' </summary>
-        Public Overrides Sub PripravParametreReportu(ByVal odkial As eGroupNastavenieTlace, lcotlacim As Fw.Win.eTypTlace)
+        Public Overrides Sub PripravParametreReportu(ByVal odkial As eGroupNastavenieTlace, lcotlacim As eTypTlace)
 
             MyBase.PripravParametreReportu(odkial, lcotlacim)
 
@@ -258,7 +258,7 @@ Namespace EcoSun.Win.Pam
         ''' <summary>
         ''' When the base Tlac returns False nothing is exported. The method still returns True.
         ''' </summary>
-        Public Overrides Function Tlac(ByVal odkial As eGroupNastavenieTlace, ByVal cotlacim As Fw.Win.eTypTlace) As Boolean
+        Public Overrides Function Tlac(ByVal odkial As eGroupNastavenieTlace, ByVal cotlacim As eTypTlace) As Boolean
 
             If MyBase.Tlac(odkial, cotlacim) Then
                 ' Calls the base version directly, so the heading set by this class's override is

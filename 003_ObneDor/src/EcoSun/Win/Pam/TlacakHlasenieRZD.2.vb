@@ -55,7 +55,7 @@ Partial Public Class TlacakHlasenieRZD
 
 #End Region
 #Region "Override BaseForm overridable routines"
-    Public Overrides Function Tlac(odkial As Enumgen.eGroupNastavenieTlace, cotlacim As eTypTlace) As Boolean
+    Public Overrides Function Tlac(odkial As eGroupNastavenieTlace, cotlacim As eTypTlace) As Boolean
         ' This is the application year itself, one more than RokHlasenia. It selects the form
         ' version and goes into the heading.
         Dim lRokInteger As Integer = CType(CType(AplikaciaData, AplikaciaDataEcosun).ROT.AppRok.Rok, Integer)

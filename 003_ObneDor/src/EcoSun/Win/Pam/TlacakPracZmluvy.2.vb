@@ -96,7 +96,7 @@ Partial Public Class TlacakPracZmluvy
     End Sub
 
 
-    Public Overrides Function Tlac(ByVal odkial As TypParent.eGroupNastavenieTlace, ByVal cotlacim As TypParent.eTypTlace) As Boolean
+    Public Overrides Function Tlac(ByVal odkial As eGroupNastavenieTlace, ByVal cotlacim As eTypTlace) As Boolean
 
         Dim lSnapPrehlad As SnapPrehladBase = Nothing
         Dim lReportTitle As String

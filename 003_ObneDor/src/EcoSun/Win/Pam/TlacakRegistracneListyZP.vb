@@ -52,7 +52,7 @@ Public Class TlacakRegistracneListyZP
 
     End Sub
 
-    Public Overrides Function Tlac(ByVal odkial As ObneDor.Fw.Data.eGroupNastavenieTlace, ByVal cotlacim As ObneDor.Fw.Win.eTypTlace) As Boolean
+    Public Overrides Function Tlac(ByVal odkial As eGroupNastavenieTlace, ByVal cotlacim As eTypTlace) As Boolean
 
         tempDirectory = AplikaciaData.Cesty.DefaultDir(Fw.Base.Cesty.eTypDefault.SuborTlace, Fw.Base.EnumDefDir.Pracovna)
 

@@ -30,7 +30,7 @@ Public Class TlacakUctovnaDavka
         TypTlacenia = eTypTlaceniaTlacak.TlacakKolekcie
         tempDirectory = AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.NastaveniaU, EnumDefDir.Standard)
     End Sub
-    Public Overrides Sub PripravParametreReportu(ByVal odkial As ObneDor.Fw.Win.eGroupNastavenieTlace, ByVal lcotlacim As eTypTlace)
+    Public Overrides Sub PripravParametreReportu(ByVal odkial As eGroupNastavenieTlace, ByVal lcotlacim As eTypTlace)
         MyBase.PripravParametreReportu(odkial, lcotlacim)
     End Sub
     Public Overrides Function Tlac(ByVal odkial As eGroupNastavenieTlace, ByVal cotlacim As eTypTlace) As Boolean

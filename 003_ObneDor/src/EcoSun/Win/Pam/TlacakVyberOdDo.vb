@@ -57,7 +57,7 @@ Public Class TlacakVyberOdDo
         Return True
     End Function
 
-    Public Overrides Sub PripravParametreReportu(ByVal odkial As ObneDor.Fw.Data.eGroupNastavenieTlace, ByVal lcotlacim As ObneDor.Fw.Data.eTypTlace)
+    Public Overrides Sub PripravParametreReportu(ByVal odkial As eGroupNastavenieTlace, ByVal lcotlacim As eTypTlace)
         MyBase.PripravParametreReportu(odkial, lcotlacim)
         ' Falls back to the tree node name when no main title was set.
         If String.IsNullOrEmpty(Me.oMemoryParametreRpt.otPrametreRPT.NadpisHlavny) Then

@@ -44,21 +44,16 @@ Partial Public Class TlacakVykazyZP : Inherits TlacakEcoSun
     ''' Neither constructor sets these auto-properties, so callers must assign them after
     ''' construction. Until then they hold the defaults shown here: Nothing, False or 0.
     ''' </summary>
-    Public Property lNazovSuboru As String = Nothing
 
-    Public Property lTlacoveSubory As Boolean = False
 
-    Public Property lStatSK As TObchodnePartnery = Nothing
 
     ''' <summary>
     ''' A value of 0 means the caller has not set RokMesiac.
     ''' </summary>
-    Public Property RokMesiac As Integer = 0
 
     ''' <summary>
     ''' Nothing here means no TZostavyZP has been assigned to the screen yet.
     ''' </summary>
-    Public Property lVykazZP As TZostavyZP = Nothing
 
 End Class
 End Namespace

@@ -39,7 +39,7 @@ Partial Class TlacakVykazyZP
         End If
     End Function
 
-    Public Overloads Overrides Sub PripravParametreReportu(odkial As Nastavtlac.eGroupNastavenieTlace, lcotlacim As eTypTlace)
+    Public Overloads Overrides Sub PripravParametreReportu(odkial As eGroupNastavenieTlace, lcotlacim As eTypTlace)
         MyBase.PripravParametreReportu(odkial, lcotlacim)
     End Sub
     Public Overloads Overrides Function Validator() As Boolean

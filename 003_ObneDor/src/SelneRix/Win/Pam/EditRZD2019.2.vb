@@ -9,9 +9,6 @@ Namespace EcoSun.Win.Pam
 Partial Public Class EditRZD2019
     Inherits ObneDor.Fw.Win._frmEditDetail
 
-    Friend WithEvents BLookUpEditXpcZamestnanec As Fw.Win.bLookUpEditXpc
-    Friend WithEvents BCalcEditNaManzelku As Fw.Win.bCalcEdit
-    Friend WithEvents BLookUpEditXpcPracPomer As Fw.Win.bLookUpEditXpc
 
 #Region "Ovladanie"
     Private Sub BLookUpEditXpcZamestnanec_EditValueChanged(sender As Object, e As EventArgs) Handles BLookUpEditXpcZamestnanec.EditValueChanged

@@ -11,10 +11,6 @@ Imports System.Xml.Serialization
 Imports ObneDor.SelneRix.Data.mvpp2026
 Namespace EcoSun.Win.Pam
 Partial Public Class ExportToXMLPam
-    Public uow As UnitOfWorkSun
-    Public lAktualnyMesiac As String
-    Public lAktualnyRok As String
-    Public lCielovyXMLsubor As String
 
     Private Sub RLFO_OdhlaskaText(rlfoType As String)
         '' !!! nastavenie volaj uz pred spustenim suboru, ktory obsahuje vypracovaneho zamestnanca  

@@ -17,8 +17,8 @@ Imports ObneDor.SelneRix.Win
 Namespace EcoSun.Win.Pam
 Partial Public Class ExportToXMLPam
 
-	Public Shared Function NaplnIbaPreOktober2026(ByVal lPracPomer As tPamPracovnyPomer, listPMV As List(Of tPamMzdyVypocet), listPMVP As List(Of tPamMzdyVypocetPolozky)) As t_oktober
-		Dim io As New t_oktober
+	Public Shared Function NaplnIbaPreOktober2026(ByVal lPracPomer As tPamPracovnyPomer, listPMV As List(Of tPamMzdyVypocet), listPMVP As List(Of tPamMzdyVypocetPolozky)) As iscp2026.t_oktober
+		Dim io As New iscp2026.t_oktober
 		With io
 			' Math.Round defaults to banker's rounding, so 0.125 becomes 0.12, unlike Zaokruhli.
 			' The format always gives two decimals, and the comma is replaced because some
@@ -36,7 +36,6 @@ Partial Public Class ExportToXMLPam
 		Return io
 	End Function
 #Region "Adresar"
-		Public sourceObject As XPObjectObneDor
 		Private Sub AddDateToDictionary(ByVal dictName As String, ByVal dateValue As Date)
 			' An unset Date equals Nothing, so an empty date writes no node.
 			If dateValue <> Nothing Then

@@ -10,14 +10,6 @@ Imports ObneDor.SelneRix.Data.VystupneSuboroveFormulare.v2022
 Namespace EcoSun.Win.Pam
     Partial Public Class ExportToXMLPam
 
-        Public MainCollection As XPCollectionSun
-        Public lXml As XMLHelper
-        Public lAktualnyRLFO As tPamRegistracnyListFO
-        Public lAktualnyPracovnyPomer As tPamPracovnyPomer
-        Public lAktualnyZamestnanec As tPamKmen
-        Public pocetZmien As Integer
-        Public lInfoList As InfoList
-        Public PouzivatelPam As tUzivatel
 
 #Region "Hromadny export RLFO pre SPText2023"
 

@@ -28,7 +28,7 @@ Partial Class GridPamUctovnaDavka
     Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()
     Me.LayoutControlGroup2 = New ObneDor.Fw.Win.bLayoutControlGroup()
     Me.RepositoryItemComboBoxVyber = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
-    Me.UPanelGridDennik1 = New ObneDor.SelneRix.Win.Pu.uPanelGridDennik()
+    Me.UPanelGridDennik1 = New ObneDor.EcoSun.Win.Pu.uPanelGridDennik()
     Me.UPanelGridPamUctovnaDavka1 = New ObneDor.SelneRix.Win.Pam.uPanelGridPamUctovnaDavka()
     Me.LayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
     Me.LayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()
@@ -130,7 +130,7 @@ Partial Class GridPamUctovnaDavka
     Me.UPanelGridDennik1.PovolDragDropNaPaneli = False
     Me.UPanelGridDennik1.PriamaTlac = False
     Me.UPanelGridDennik1.QuickSearchEnabled = False
-    Me.UPanelGridDennik1.RezimDennika = ObneDor.SelneRix.Win.Pu.eRezimDennika.Kompletny
+    Me.UPanelGridDennik1.RezimDennika = ObneDor.EcoSun.Win.Pu.eRezimDennika.Kompletny
     Me.UPanelGridDennik1.RiadkovaEditacia = False
     Me.UPanelGridDennik1.RokVisible = False
     Me.UPanelGridDennik1.SchovavatTooBar = False
@@ -233,7 +233,7 @@ Partial Class GridPamUctovnaDavka
   Private WithEvents RepositoryItemComboBoxVyber As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
   Friend WithEvents UPanelGridPamUctovnaDavka1 As ObneDor.SelneRix.Win.Pam.uPanelGridPamUctovnaDavka
   Friend WithEvents LayoutControlItem1 As Fw.Win.bLayoutControlItem
-  Friend WithEvents UPanelGridDennik1 As ObneDor.SelneRix.Win.Pu.uPanelGridDennik
+  Friend WithEvents UPanelGridDennik1 As ObneDor.EcoSun.Win.Pu.uPanelGridDennik
   Friend WithEvents SplitterItem1 As Fw.Win.bSplitterItem
   Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
   Friend WithEvents LayoutControlGroup2 As Fw.Win.bLayoutControlGroup

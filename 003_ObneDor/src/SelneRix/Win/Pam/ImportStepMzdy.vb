@@ -5,13 +5,6 @@ Imports ObneDor.Fw.Data
 
 Namespace EcoSun.Win.Pam
     Partial Public Class ImportStepMzdy
-        Private ReadOnly Konfiguracia As Nastavenia
-        Private ReadOnly Zaznamy As Dictionary(Of String, Zaznam)
-        Private ReadOnly Pomery As Dictionary(Of Integer, Zaznam)
-        Private ReadOnly ZdrojPomerov As Dictionary(Of Integer, DataRow)
-        Private ReadOnly MesacnePomery As Dictionary(Of String, DataRow)
-        Private ReadOnly Mzdy As Dictionary(Of String, Zaznam)
-        Private ReadOnly Vrat As Vysledok
 
         Private Function NajdiPomer(riadok As DataRow, datum As Date?) As Zaznam
             Dim zamestnanec = I(riadok, "ID_MZ11")

@@ -9,15 +9,8 @@ Partial Public Class TlacakELDP
     Inherits TlacakSelneRix
 
     ' konštanty riadkov pre šablóny tlačív  
-    Private lObdobia As String
 
-    Dim dcx_pmv As DevExpress.Xpo.XPQuery(Of Data.tPamMzdyVypocet)
 
-    Friend WithEvents CheckedComboBoxEditPracovnyPomer As Fw.Win.bCheckedComboBoxEdit
-    Friend WithEvents CheckedComboBoxEditRok As DevExpress.XtraEditors.CheckedComboBoxEdit
-    Friend WithEvents CheckedComboBoxEditStredisko As DevExpress.XtraEditors.CheckedComboBoxEdit
-    Friend WithEvents LayoutRok As Fw.Win.bLayoutControlItem
-    Friend WithEvents LayoutStredisko As Fw.Win.bLayoutControlItem
 
 #Region "Tisc RSMS"
     ' tlac RSMS
@@ -37,7 +30,7 @@ Partial Public Class TlacakELDP
 
 #End Region
 #Region "Tlac Prehľad súm refundcie PD RF"
-    Private Sub SpracujHS(ByRef uow As Data.UnitOfWorkSelneRix, ByRef lNovyRiadok As Data.tTlacak, ByRef lHS As Data.tHS, ByVal lPrvyDenMesiaca As Date, ByVal lPoslednyDenMesiaca As Date, ByVal lPoradie As Integer, ByVal lPopis As String, Optional lPohlavie As Data.enumPohlavie = Nothing)
+    Private Sub SpracujHS(ByRef uow As UnitOfWorkSelneRix, ByRef lNovyRiadok As Data.tTlacak, ByRef lHS As Data.tHS, ByVal lPrvyDenMesiaca As Date, ByVal lPoslednyDenMesiaca As Date, ByVal lPoradie As Integer, ByVal lPopis As String, Optional lPohlavie As Data.enumPohlavie = Nothing)
         Dim lStatistika(3) As Decimal
         ' Slot 0 holds the total and slots 1..8 the categories; UPtel leaves room up to index 10.
         Dim lSuhrn(UPtel) As Decimal
@@ -58,7 +51,7 @@ Partial Public Class TlacakELDP
     End Sub
 
 
-    Private Sub ZapisRiadokDoTtlacak(ByRef uow As Data.UnitOfWorkSelneRix, ByRef lNovyRiadok As Data.tTlacak, ByRef lHS As Data.tHS, ByVal lPoradie As String, ByVal lPopis As String, ByVal lHodnotaKategoria() As Decimal)
+    Private Sub ZapisRiadokDoTtlacak(ByRef uow As UnitOfWorkSelneRix, ByRef lNovyRiadok As Data.tTlacak, ByRef lHS As Data.tHS, ByVal lPoradie As String, ByVal lPopis As String, ByVal lHodnotaKategoria() As Decimal)
 
         lNovyRiadok = New Data.tTlacak(uow) With {.Pole3 = lPoradie, .Pole4 = lPopis}
         If lHS Is Nothing Then

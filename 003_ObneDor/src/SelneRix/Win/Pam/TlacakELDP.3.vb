@@ -22,11 +22,6 @@ Namespace EcoSun.Win.Pam
 Partial Public Class TlacakELDP
     Inherits TlacakSelneRix
 
-    Private lDanovyBonusSpolu As Decimal
-    Private lZamestnaneckaPremia As Decimal
-    Private lPreplatokNaDanovomBonuse As Decimal
-    Private lPreplatokNaZamPremii As Decimal
-    Private lPreplatokNaUrokoch As Decimal
 
 #Region "POMOCNE HODNOTY 2019"
         ''' <summary>

@@ -13,15 +13,8 @@ Namespace EcoSun.Win.Pam
 Partial Public Class TlacakELDP
     Inherits TlacakSelneRix
 
-    Private Const UPtel As Integer = 10
-    Private Const GPtel As Integer = 11
-    Private Const RFtel As Integer = 12
-    Private Const OSPnec As Integer = 13
-    Private Const PFPtel As Integer = 14
 
-    Private AplikaciaData As ObneDor.Fw.Data.AplikaciaData
 
-    Friend WithEvents CheckedComboBoxEditMesiac As DevExpress.XtraEditors.CheckedComboBoxEdit
 
     ''' <summary>
     ''' Fills the record passed in and returns that same instance; no new record is created here.

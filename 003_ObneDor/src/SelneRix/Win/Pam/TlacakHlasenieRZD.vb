@@ -11,30 +11,11 @@ Namespace EcoSun.Win.Pam
 Partial Public Class TlacakHlasenieRZD
     Inherits TlacakSelneRix
 
-    Private dcx_pmv As XPQuery(Of tPamMzdyVypocet)
     ''' <summary>
     ''' Child-bonus attachment rows for the report, rebuilt on every PripravMainKolekciu for index
     ''' 304.
     ''' </summary>
-    Public DetiHlaseniaNaDu As List(Of PrilohaDetiNaHlaseni)
 
-    Friend WithEvents LayoutControlItemVytvoritXML As Global.DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BEnumGridLookUpEditDruhVykazu As ObneDor.Fw.Win.bEnumGridLookUpEdit
-    Friend WithEvents LayoutControlItemDruhVykazu As Global.DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BCalcEditRiad01 As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRiad00 As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents LayoutCast1_2019 As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents BCalcEditRiad11 As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRiad10 As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRiad08 As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRiad07 As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRiad06 As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRiad05 As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRiad04 As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRiad03 As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRiad02 As ObneDor.Fw.Win.bCalcEdit
-    Friend WithEvents LayoutRok As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents lciRiadok_1a As ObneDor.Fw.Win.bLayoutControlItem
 
     ''' <summary>
     ''' Writes the report XML directly in UTF-8 without a template or XSD. TlacPolozkuXML is the

@@ -5,37 +5,19 @@ Namespace EcoSun.Win.Pam
 Partial Public Class TlacakHlasenieRZD
     Inherits TlacakSelneRix
 
-    Dim AplikaciaData As Fw.Data.AplikaciaData
-    Dim NoMainCollection As Boolean
 
     ''' <summary>
     ''' Indexed by report row number. This class writes up to index 19, so the array must hold at
     ''' least 20 entries.
     ''' </summary>
-    Public lTabulka As Decimal()
-    Public RokHlasenia As Integer
-    Private oReportParObj As ReportParObjSelneRix
 
-    Friend WithEvents LayoutControlItemOpravnyDatum As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents LayoutGroupDodatocneHlasenie2019 As DevExpress.XtraLayout.LayoutControlGroup
 
-    Friend WithEvents BCalcEditRiad09 As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRiadF As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRiadE As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRiadC As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRiadB As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRiadD As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditRiadA As Fw.Win.bCalcEdit
-    Friend WithEvents LayoutGroupDodatocneHlasenie2018 As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents BComboBoxEditRok As Fw.Win.bComboBoxEdit
-    Friend WithEvents BCalcEditRiad01a As Fw.Win.bCalcEdit
 
     Public Delegate Sub InvokeDelegate()
 
 #Region "Dodatocne hlasenie"
 
 
-    Private lObdobia As String
 
     Private Sub BEnumGridLookUpEditDruhVykazu_EditValueChanged(sender As Object, e As EventArgs) Handles BEnumGridLookUpEditDruhVykazu.EditValueChanged
 

@@ -11,8 +11,8 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports Utils = DevExpress.XtraLayout.Utils
 
 Imports ObneDor.Fw
-Imports ecoData = ObneDor.SelneRix.Data
-Imports pamData = ObneDor.SelneRix.Data
+Imports ecoData = ObneDor.EcoSun.Data
+Imports pamData = ObneDor.EcoSun.Data
 Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Data
 Imports ObneDor.SelneRix.Win.Pu
@@ -199,7 +199,7 @@ Public Class TlacakPracovnePomery
                             ' made.
                             If Me.BCheckEditOdoslatElektronicky.Checked AndAlso Not String.IsNullOrEmpty(itmPracPomer?.Zamestnanec?.MailZamestnanca?.Cislo) AndAlso
                                 Not String.IsNullOrEmpty(itmPracPomer?.Zamestnanec?.HesloElektronicky) Then
-                                Call SpracujSuborInformacie(itmPracPomer, lcestaSuborHeslo, lcestaSubor, CType(AplikaciaData, ecoData.AplikaciaDataSelnerix))
+                                Call SpracujSuborInformacie(itmPracPomer, lcestaSuborHeslo, lcestaSubor, CType(AplikaciaData, ecoData.AplikaciaDataEcosun))
                             End If
                         Next
 
@@ -465,7 +465,7 @@ Public Class TlacakPracovnePomery
     ''' only the attachment and the cleared Info flags, not pending changes in the form's Uow.
     ''' in_Subor must already exist, because it is read into the attachment.
     ''' </summary>
-    Private Sub SpracujSuborInformacie(itmPracPomer As tPamPracovnyPomer, in_SuborHeslo As String, in_Subor As String, in_AplikaciaData As pamData.AplikaciaDataSelnerix)
+    Private Sub SpracujSuborInformacie(itmPracPomer As tPamPracovnyPomer, in_SuborHeslo As String, in_Subor As String, in_AplikaciaData As pamData.AplikaciaDataEcosun)
         Using lUOW As New pamData.UnitOfWorkSelneRix(in_AplikaciaData)
 
             Dim lPracPomer As tPamPracovnyPomer = lUOW.FindObject(Of tPamPracovnyPomer)(CriteriaOperator.Parse(String.Format("{0}=?", "Oid"), itmPracPomer.Oid))
@@ -499,7 +499,7 @@ Public Class TlacakPracovnePomery
             lPriloha2(0) = New System.IO.FileInfo(in_SuborHeslo)
 
             ' The organization comes from the form's Uow, not from lUOW.
-            Dim organizacia As ecoData.tOrganizacia = CType(Me.Uow.AplikaciaData, ecoData.AplikaciaDataSelnerix).Nastavenia.Global.VlastnaOrganizacia
+            Dim organizacia As ecoData.tOrganizacia = CType(Me.Uow.AplikaciaData, ecoData.AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
 
             Dim lTextMailu As String = "Písomná informácia k pracovnému pomeru." & vbCrLf & "Organizácia : " & organizacia?.Nazov
             Dim lPredmetMailu As String = "Informácia k PP"
@@ -572,7 +572,7 @@ Public Class TlacakPracovnePomery
     End Function
 
     Private Sub PoslatVyplatnePasky(odkial As eGroupNastavenieTlace, pracPomer As ecoData.tPamPracovnyPomer, cestaPDF As String, email As String, hesloPDF As String)
-        Dim lcerpat As Decimal = CType(Me.AplikaciaData, ecoData.AplikaciaDataSelnerix).NastaveniaPam.GlobalPam.OdpocitatelneMinimum
+        Dim lcerpat As Decimal = CType(Me.AplikaciaData, ecoData.AplikaciaDataEcosun).NastaveniaPam.GlobalPam.OdpocitatelneMinimum
         ' Parameter1 is left unchanged when the minimum is not positive.
         If lcerpat > 0 Then Me.parentTlacakParam.objtParametreReport.Parameter1 = lcerpat.ToString
         ' Z formu sa spravy parametre na tlač
@@ -610,7 +610,7 @@ Public Class TlacakPracovnePomery
 
         Dim lPriloha2(0) As System.IO.FileInfo
         lPriloha2(0) = New System.IO.FileInfo(cestaPDF)
-        Dim organizacia As ecoData.tOrganizacia = CType(Me.Uow.AplikaciaData, ecoData.AplikaciaDataSelnerix).Nastavenia.Global.VlastnaOrganizacia
+        Dim organizacia As ecoData.tOrganizacia = CType(Me.Uow.AplikaciaData, ecoData.AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
 
         ' The period is shown as "period/year" in the mail text.
         Dim lTextMailu As String = "Vaša výplatná listina za obdobie : " & Me.AplikaciaData.ROT.Obdobie.ToString & "/" & Me.AplikaciaData.ROT.AppRok.Rok & vbCrLf & "Organizácia : " & organizacia?.Nazov

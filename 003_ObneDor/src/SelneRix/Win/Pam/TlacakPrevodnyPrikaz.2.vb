@@ -11,8 +11,6 @@ Namespace EcoSun.Win.Pam
 Partial Public Class TlacakPrevodnyPrikaz
     Inherits TlacakSelneRix
 
-    Friend WithEvents BCheckEditZaloha As bCheckEdit
-    Friend WithEvents BCalcEditZaloha As bCalcEdit
 
 #Region "Zálohy na úhradu mzdy"
     ''' <summary>

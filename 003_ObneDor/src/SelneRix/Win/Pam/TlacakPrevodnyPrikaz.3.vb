@@ -6,33 +6,7 @@ Namespace EcoSun.Win.Pam
 Partial Public Class TlacakPrevodnyPrikaz
     Inherits TlacakSelneRix
 
-    Dim dc1 As XPQuery(Of tPrikazPolozka)
-    Dim lPrebiehaNacitanie As Boolean
 
-    Friend WithEvents BDateEditDatumUhrady As Fw.Win.bDateEdit
-    Friend WithEvents BCheckEditSocialnaMVPP As Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditZdravotne As Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditDan As Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditMzdy As Fw.Win.bCheckEdit
-    Friend WithEvents BCalcEditDan As Fw.Win.bCalcEdit
-    Friend WithEvents BCheckEditOdbory As Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditSOLLATRA As Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditDDS As Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditZrazky As Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditSocialneNepravidelny As Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditZpDividendy As Fw.Win.bCheckEdit
-    Friend WithEvents BCheckEditSocialnyFond As Fw.Win.bCheckEdit
-    Friend WithEvents BCalcEditSpolu As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditMzdy As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditSocialnyFond As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditOdbory As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditSOLLATRA As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditDDS As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditZrazky As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditSocialnaVPP As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditSocialnaMVPP As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditDividendy As Fw.Win.bCalcEdit
-    Friend WithEvents BCalcEditZdravotne As Fw.Win.bCalcEdit
 
     ''' <summary>
     ''' Sums the amounts under codes M804 and M805 for one employment relation and period, and only

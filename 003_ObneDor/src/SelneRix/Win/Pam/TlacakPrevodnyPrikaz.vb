@@ -6,15 +6,7 @@ Namespace EcoSun.Win.Pam
 Partial Public Class TlacakPrevodnyPrikaz
     Inherits TlacakSelneRix
 
-    Private AplikaciaData As ObneDor.Fw.Data.AplikaciaData
-    Public lMesiac As Integer
-    Public lRok As Integer
-    Private lGenerovaneHS As tHS
 
-    Friend WithEvents BCheckedComboBoxEditBanky As bCheckedComboBoxEdit
-    Friend WithEvents BCheckedComboBoxEditStredisko As bCheckedComboBoxEdit
-    Friend WithEvents BLookUpEditXnoUcet As bLookUpEditXno
-    Friend WithEvents BCheckEditVsetkoPoHS As bCheckEdit
 
     Public Overrides Sub PoShowGroup()
         ' The guard keeps the lists from being filled a second time.

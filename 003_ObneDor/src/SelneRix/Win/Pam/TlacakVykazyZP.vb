@@ -10,13 +10,7 @@ Namespace EcoSun.Win.Pam
 Partial Public Class TlacakVykazyZP
     Inherits TlacakSelneRix
 
-    Private AplikaciaData As Fw.Data.AplikaciaData
-    Private lNazovSuboru As String
-    Private lTlacoveSubory As Boolean
 
-    Friend WithEvents ComboBoxCharakterDavky As Fw.Win.bImageComboBoxEdit
-    Friend WithEvents BGridLookUpEditXnoZdravPoistovna As Fw.Win.bGridLookUpEditXno
-    Friend WithEvents BGridLookUpEditXnoZPVykaz As Fw.Win.bGridLookUpEditXno
 
     Private Sub VytlacVykazPreZP(ByVal in_ID As String, ByVal in_Odkial As eGroupNastavenieTlace, ByVal in_TlacakIndex As Integer, Optional ByVal in_Criteria As DevExpress.Data.Filtering.CriteriaOperator = Nothing, Optional ByVal in_Poistovna As Data.tZdravPoistovna = Nothing)
         Dim lDen As Integer

@@ -21,6 +21,8 @@ Namespace EcoSun.Win.Pu
         Generovanie_Kontrola = KontrolnaDavka
         Pridavat = KontrolnaDavka
         Kontrola = KontrolnaDavka
+        ' 003 GridPamUctovnaDavka: the posting batch's lines, read-only (no branch names it: the last one's filter)
+        Kompletny = 5
     End Enum
 
 End Namespace
