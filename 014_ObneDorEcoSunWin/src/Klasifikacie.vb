@@ -90,6 +90,7 @@ Public Enum eTypTlace
     TlacitPriamo = 5
     ExportTo = 6
     DesignerRibon = 7
+    <System.ComponentModel.Browsable(False)> VynutenyNajnix = 100 ' 003 MostikWinPamDll: another version's forced print mode (value unknown; no branch here names it)
 End Enum
 
 Public Enum eTypTlaceniaTlacak

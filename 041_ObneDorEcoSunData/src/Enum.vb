@@ -204,6 +204,14 @@ Public Enum enumZdravotnyStav
     <Description("RD Zdravotné - znížený odvod")> RD_Zdravotné_znížený_odvod = 21
     <Description("CID Zdravotné - znížený odvod")> CID_Zdravotné_znížený_odvod = 22
     <System.ComponentModel.Browsable(False)> InvalidaI = 100 ' 003 ImportOsobnyDotaznik: another version's state (read from a questionnaire code) whose retirement-age date it takes
+    <System.ComponentModel.Browsable(False)> Cerpanie_ochranneho_rezimu = 101 ' 003 EditKmen2/EditPracovnyPomer2: another version's states (levy degrees, protective regime, pensioner kinds) the windows test; none stored here
+    <System.ComponentModel.Browsable(False)> Odvod_1_stupen = 102
+    <System.ComponentModel.Browsable(False)> Odvod_2_stupen = 103
+    <System.ComponentModel.Browsable(False)> Odvod_3_stupen = 104
+    <System.ComponentModel.Browsable(False)> RodicovskyDochodca1 = 105
+    <System.ComponentModel.Browsable(False)> CiastocnyInvaliditaTZP = 106
+    <System.ComponentModel.Browsable(False)> TelesneZdrHendikepovanaOsoba = 107
+    <System.ComponentModel.Browsable(False)> StarobnyInvalidnyDochodca = 108
 End Enum
 
 ''' <summary>

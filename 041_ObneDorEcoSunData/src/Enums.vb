@@ -372,6 +372,7 @@ Public Enum EnumPracovnyPomerTyp
     <System.ComponentModel.Browsable(False)> TVC2 = 6
     <System.ComponentModel.Browsable(False)> TVC3 = 7
     <System.ComponentModel.Browsable(False)> TPP = 8
+    <System.ComponentModel.Browsable(False)> Pomocny = 9 ' 003 EditPracovnyPomer2: the type it forces for employment kind 009
 End Enum
 
 Public Enum EnumPracovnyPomerNaDobu

@@ -24,6 +24,15 @@ Public Enum enumDruhPracovnehoPomeru
     <ComponentModel.Description("Dohoda o brigádnickej činnosti študenta")> Dohoda_o_brigádnickej_činnosti_študenta = 60
     <ComponentModel.Description("Odborný výcvik")> Odborný_výcvik = 70
     <ComponentModel.Description("Dohoda o pracovnej činnosti na výkon sezónnej práce")> Dohoda_Sezonna_Praca = 80
+    <System.ComponentModel.Browsable(False)> DOH = 200 ' 003 EditPracovnyPomer2: another version's contract-kind codes its checks name (agreements DOH/DOC/DOD/DOH2, DVS, HLP, POM, ...); none stored here
+    <System.ComponentModel.Browsable(False)> DOC = 201
+    <System.ComponentModel.Browsable(False)> DOD = 202
+    <System.ComponentModel.Browsable(False)> DVS = 203
+    <System.ComponentModel.Browsable(False)> HLP = 204
+    <System.ComponentModel.Browsable(False)> POM = 205
+    <System.ComponentModel.Browsable(False)> DOH2 = 206
+    <System.ComponentModel.Browsable(False)> _80_NemocOsetSVPCud = 207
+    <System.ComponentModel.Browsable(False)> RodicFingujuciakomZamestnavatel = 208
 End Enum
 
 Public Enum enumPoznamkaPrikazu

@@ -66,12 +66,8 @@ namespace DevExpress.XtraBars
         public DefaultBoolean AllowStubGlyph { get; set; }
         public Image ImageUri2 { get; set; }
     }
-    public partial class BarItemAppearances : BaseAppearanceCollection
+    public partial class BarItemAppearances : StateAppearances
     {
-        public AppearanceObject Normal => Get("Normal");
-        public AppearanceObject Hovered => Get("Hovered");
-        public AppearanceObject Pressed => Get("Pressed");
-        public AppearanceObject Disabled => Get("Disabled");
     }
     /// <summary>A command of a bar or menu.</summary>
     public partial class BarItem : Component

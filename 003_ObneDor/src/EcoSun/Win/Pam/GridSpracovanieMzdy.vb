@@ -79,7 +79,7 @@ Public Class GridSpracovanieMzdy
     Dim oPP = CType(UPanelGridPracovnyPomerVypocet1.GridView.GetRow(UPanelGridPracovnyPomerVypocet1.GridView.FocusedRowHandle), tPamPracovnyPomer)
     ' Reapplies the same year and period filter set on load.
     CType(UPanelGridOdchylkyPodlaCisla1.DataSource, XPCollectionSun).Criteria =
-    CriteriaOperator.Parse($"{NameOf(BFwClassInfo.Rok)}=? And {NameOf(BFwClassInfo.Mesiac)}=?", AplikaciaData.ROT.AppRok.Rok.ToString, AplikaciaData.ROT.Obdobie)
+    CriteriaOperator.Parse($"{NameOf(tPamOdchylky.Rok)}=? And {NameOf(tPamOdchylky.Mesiac)}=?", AplikaciaData.ROT.AppRok.Rok.ToString, AplikaciaData.ROT.Obdobie)
 
     UPanelDisplayMzdy1.Nacitaj(uow, AplikaciaData.ROT.AppRok.Rok, AplikaciaData.ROT.Obdobie, oPP)
 

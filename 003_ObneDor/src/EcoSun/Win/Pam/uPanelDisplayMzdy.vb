@@ -72,7 +72,7 @@ Public Class uPanelDisplayMzdy
             ' Values 2, 4 and 3 select LayoutControlGroup2, 4 and 3, the order in which the tabs
             ' appear.
             Dim PosledneZobrazenaSkupina As Integer = 2
-            lPamMzdyVypocetAktual = Uow.FindObject(Of Data.tPamMzdyVypocet)(CriteriaOperator.Parse($"{NameOf(Data.tPamMzdyVypocet.PracPomer)}.{NameOf(Data.tPamMzdyVypocet.PracPomer.Oid)}=? And {NameOf(Data.tPamMzdyVypocet.Mesiac)}=? And {NameOf(Data.tPamMzdyVypocet.Rok)}=?", PracPomer.Oid, Mesiac, Rok))
+            lPamMzdyVypocetAktual = Uow.FindObject(Of Data.tPamMzdyVypocet)(CriteriaOperator.Parse($"{NameOf(Data.tPamMzdyVypocet.PracPomer)}.{NameOf(Data.tPamPracovnyPomer.Oid)}=? And {NameOf(Data.tPamMzdyVypocet.Mesiac)}=? And {NameOf(Data.tPamMzdyVypocet.Rok)}=?", PracPomer.Oid, Mesiac, Rok))
             ModuleSuspendDrawing.SuspendDrawing(Me)
             LayoutControlGroup2.BeginUpdate()
             ' Clears controls and menu links from the previous build before new ones are added.
@@ -89,7 +89,7 @@ Public Class uPanelDisplayMzdy
                 ' Holds up to 11 override editors; only five member names create them.
                 Dim CalcEditManArray(10) As Fw.Win.ucCheckEditCalcEdit
                 Dim Mzda As Decimal = Nothing
-                Dim mesacData As Data.tMesiac = Nothing
+                Dim mesacData As Object = Nothing
                 Dim counter As Integer = 0
                 Dim countermen As Integer = 0
                 ' This is an exact type comparison. A form derived from GridSpracovanieMzdy falls

@@ -285,7 +285,7 @@ Partial Public Class EditPracovnyPomer2 : Inherits ObneDor.Fw.Win._frmEditDetail
             If zdravotnyStav = enumZdravotnyStav.RodicovskyDochodca1 Or
                zdravotnyStav = enumZdravotnyStav.CiastocnyInvaliditaTZP Or
                zdravotnyStav = enumZdravotnyStav.TelesneZdrHendikepovanaOsoba Or
-               zdravotnyStav = enumZdravotnyStav.StarobnyDochodca Or
+               zdravotnyStav = enumZdravotnyStav.Starobný_dôchodca Or
                zdravotnyStav = enumZdravotnyStav.StarobnyInvalidnyDochodca Then
                 If CType(BCheckEditUplatnitMinimum.EditValue, Boolean) Then
                     ' Clears NCZD only when the health status began before 1 January of the
