@@ -59,6 +59,7 @@ Public Enum eTypStav
     ' m012: another version's names of a plain row (012 TlacakObjektPu: reports and group rows alike, as Nic here)
     Normalny = Nic
     Ziadny = Nic
+    Ziaden = Nic ' g003f: 003 TlacakObjektPam's spelling
     ' g002: 002's name of a plain print row (TlacakObjektFenrevel)
     Standardny = Nic
     ' g002: 002's print dialogs: a user's own report row (ChcemPridatVlastne with its ParentIndex), a row with own reports

@@ -69,7 +69,7 @@ Public Class TlacakKmenZamest
 
         Dim lvysledok As Boolean = MyBase.PripravMainKolekciu(odkial)
 
-        Dim pamKmen As ObneDor.EcoSun.Data.Pam.tPamKmen
+        Dim pamKmen As ObneDor.EcoSun.Data.tPamKmen
 
         If lvysledok Then
 
@@ -82,7 +82,7 @@ Public Class TlacakKmenZamest
                     ' The Oid goes in as a criteria parameter, so the filter matches only the
                     ' selected employee's record.
                     lFilter = DevExpress.Data.Filtering.CriteriaOperator.Parse("" & "Oid = ?   ", pamKmen.Oid)
-                    TypCollection = GetType(ObneDor.EcoSun.Data.Pam.tPamKmen)
+                    TypCollection = GetType(ObneDor.EcoSun.Data.tPamKmen)
                     ' This replaces the collection prepared by the base class. It is built on the
                     ' same Uow that feeds the lookup.
                     MainCollection = New XPCollectionSunDisplay(Uow, TypCollection, lFilter)
@@ -142,7 +142,7 @@ Public Class TlacakKmenZamest
         Uow = New UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
 
         'Kniha osob
-        Dim vdxsKmen As New XPServerCollectionSourceSun(Uow, GetType(ObneDor.EcoSun.Data.Pam.tPamKmen))
+        Dim vdxsKmen As New XPServerCollectionSourceSun(Uow, GetType(ObneDor.EcoSun.Data.tPamKmen))
         BindXpoGridLookup(Me.BLookUpEditKmen, "CeleMeno", vdxsKmen, "OSC", New String() {"OSC", "CeleMeno"}, Nothing, 0, "")
 
     End Sub

@@ -9,10 +9,10 @@ Public Class GridPamUctovnaDavka
   End Sub
   Private Sub GridPamUctovnaDavka_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-    Dim uow As New Data.UnitOfWorkSelnerixPam(AplikaciaData)
+    Dim uow As New UnitOfWorkSelnerixPam(AplikaciaData)
     Dim param As New Fw.Data.ParametreObdobiaPreUow(AplikaciaData.ROT.Obdobie, 12)
     uow.ParamObjekt = param
-    Dim lXpsource = New XPServerCollectionSourceSun(uow, GetType(Data.tPamUctovnaDavka))
+    Dim lXpsource = New XPServerCollectionSourceSun(uow, GetType(EcoSun.Data.tPamUctovnaDavka))
     UPanelGridPamUctovnaDavka1.InitAsParent(lXpsource, GetType(EditPamUctovnaDavka), AplikaciaWin, False, False)
 
     UPanelGridDennik1.typZobrazenieDennika = 2
