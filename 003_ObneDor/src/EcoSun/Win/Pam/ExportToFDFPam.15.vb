@@ -55,7 +55,7 @@ Partial Public Class ExportToFDFPam
             ' A natural person is filled with personal name and postal address. Any other subject,
             ' including one with no legal-subject value, gets the organization name and billing
             ' address.
-            If DataSpolFun.MaHodnotu(firma.PravnySubjekt) AndAlso firma.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+            If DataSpolFun.MaHodnotu(firma.PravnySubjekt) AndAlso firma.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
                 lFdf.Nahrad("priezvisko", firma?.FyzickaOsoba?.Priezvisko, True)
                 lFdf.Nahrad("meno", firma?.FyzickaOsoba?.Meno, True)
                 lFdf.Nahrad("titul", firma?.FyzickaOsoba?.Titul?.Titul, True)

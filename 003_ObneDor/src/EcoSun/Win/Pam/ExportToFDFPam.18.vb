@@ -87,7 +87,7 @@ Partial Public Class ExportToFDFPam
 
             ' A natural person fills the name and title fields, and any other subject fills the
             ' business name. Both branches write to the same fo_ address fields.
-            If MaHodnotu(_Organizacia.PravnySubjekt) AndAlso _Organizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+            If MaHodnotu(_Organizacia.PravnySubjekt) AndAlso _Organizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
                 lFdf.Nahrad("fo_priezvisko", _Organizacia?.FyzickaOsoba?.Priezvisko, True)
                 lFdf.Nahrad("fo_meno", _Organizacia?.FyzickaOsoba?.Meno, True)
                 lFdf.Nahrad("fo_titul_pred", _Organizacia?.FyzickaOsoba?.Titul?.Titul, True)
@@ -380,7 +380,7 @@ Partial Public Class ExportToFDFPam
 
         If Not IsNothing(_Organizacia) Then
             lFdf.Nahrad("DIC", _Organizacia.DIC, False)
-            If MaHodnotu(_Organizacia.PravnySubjekt) AndAlso _Organizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+            If MaHodnotu(_Organizacia.PravnySubjekt) AndAlso _Organizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
                 ' The subject is written as surname, a space, then first name.
                 lFdf.Nahrad("Subjekt", $"{_Organizacia?.FyzickaOsoba?.Priezvisko} {_Organizacia?.FyzickaOsoba?.Meno}", True)
                 lFdf.Nahrad("Rodne_cislo", _Organizacia?.FyzickaOsoba?.RodneCislo.Trim, True)

@@ -203,7 +203,7 @@ Partial Public Class ExportToFDFPam
 
         ' A natural-person employer gets surname, name and titles. Any other legal form gets only
         ' its name in z05.
-        If CType(zz.RocneZD.VlastnaOrganizacia.PravnySubjekt, EnumPravnySubjekt) = EnumPravnySubjekt.FyzickaOsoba Then
+        If CType(zz.RocneZD.VlastnaOrganizacia.PravnySubjekt, EnumPravnySubjekt) = EnumPravnySubjekt.Fyzický Then
             lFdf.Nahrad("z02", zz.RocneZD.VlastnaOrganizacia.FyzickaOsoba?.Priezvisko, True)
             lFdf.Nahrad("z03", zz.RocneZD.VlastnaOrganizacia.FyzickaOsoba?.Meno, True)
             lFdf.Nahrad("z04a", zz.RocneZD.VlastnaOrganizacia.FyzickaOsoba?.Titul?.Titul, True)

@@ -65,7 +65,7 @@ Partial Public Class ExportToFDFPam
 
         lFdf.DoplnRiadokHodnotuDoFDF("p13", Org.DIC, False)
 
-        If Org.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+        If Org.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
             lFdf.DoplnRiadokHodnotuDoFDF("p14", Org.FyzickaOsoba?.Priezvisko, True)
             lFdf.DoplnRiadokHodnotuDoFDF("p15", Org.FyzickaOsoba?.Meno, True)
             lFdf.DoplnRiadokHodnotuDoFDF("p16a", Org.FyzickaOsoba?.Titul?.Titul, True)
@@ -213,7 +213,7 @@ Partial Public Class ExportToFDFPam
 
         lFdf.DoplnRiadokHodnotuDoFDF("p11", Org.DIC, False)
 
-        If Org.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+        If Org.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
             lFdf.DoplnRiadokHodnotuDoFDF("p12", Org.FyzickaOsoba?.Priezvisko, True)
             lFdf.DoplnRiadokHodnotuDoFDF("p13", Org.FyzickaOsoba?.Meno, True)
             lFdf.DoplnRiadokHodnotuDoFDF("p14a", Org.FyzickaOsoba?.Titul?.Titul, True)
@@ -350,7 +350,7 @@ Partial Public Class ExportToFDFPam
 
         lFdf.DoplnRiadokHodnotuDoFDF("p11", Org.DIC, False)
 
-        If Org.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+        If Org.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
             lFdf.DoplnRiadokHodnotuDoFDF("p12", Org.FyzickaOsoba?.Priezvisko, True)
             lFdf.DoplnRiadokHodnotuDoFDF("p13", Org.FyzickaOsoba?.Meno, True)
             lFdf.DoplnRiadokHodnotuDoFDF("p14a", Org.FyzickaOsoba?.Titul?.Titul, True)

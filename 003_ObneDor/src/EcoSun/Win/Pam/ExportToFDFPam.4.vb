@@ -33,20 +33,20 @@ Partial Public Class ExportToFDFPam
 
         ' Values 1 and 2 each tick their own box. Any other value ticks the third box, and only
         ' that type writes the discovery date here and rows 12 and 13 later.
-        If CType(CType(Parameter4, pu.TlacakHlasenieRZD).BEnumGridLookUpEditDruhVykazu.EditValue, Integer) = 1 Then
+        If CType(CType(Parameter4, TlacakHlasenieRZD).BEnumGridLookUpEditDruhVykazu.EditValue, Integer) = 1 Then
             lFdf.Nahrad("dhh", "X", False)
-        ElseIf CType(CType(Parameter4, pu.TlacakHlasenieRZD).BEnumGridLookUpEditDruhVykazu.EditValue, Integer) = 2 Then
+        ElseIf CType(CType(Parameter4, TlacakHlasenieRZD).BEnumGridLookUpEditDruhVykazu.EditValue, Integer) = 2 Then
             lFdf.Nahrad("dhoh", "X", False)
         Else
             lFdf.Nahrad("dhdh", "X", False)
             ' An empty date editor casts to the default Date, which equals Nothing here, so the
             ' discovery date fields stay blank.
-            If CType(CType(Parameter4, pu.TlacakHlasenieRZD).BDateEditOpravnyDatum.EditValue, Date) <> Nothing Then
-                lFdf.Nahrad("Datum_zistenia_den", String.Format("{0:0#}", CType(CType(Parameter4, pu.TlacakHlasenieRZD).BDateEditOpravnyDatum.EditValue, Date).Day), False)
-                lFdf.Nahrad("Datum_zistenia_mes", String.Format("{0:0#}", CType(CType(Parameter4, pu.TlacakHlasenieRZD).BDateEditOpravnyDatum.EditValue, Date).Month), False)
+            If CType(CType(Parameter4, TlacakHlasenieRZD).BDateEditOpravnyDatum.EditValue, Date) <> Nothing Then
+                lFdf.Nahrad("Datum_zistenia_den", String.Format("{0:0#}", CType(CType(Parameter4, TlacakHlasenieRZD).BDateEditOpravnyDatum.EditValue, Date).Day), False)
+                lFdf.Nahrad("Datum_zistenia_mes", String.Format("{0:0#}", CType(CType(Parameter4, TlacakHlasenieRZD).BDateEditOpravnyDatum.EditValue, Date).Month), False)
                 ' The year is written with two digits, so 2023 becomes "23". This relies on a
                 ' four-digit year.
-                lFdf.Nahrad("Datum_zistenia_rok", CType(CType(Parameter4, pu.TlacakHlasenieRZD).BDateEditOpravnyDatum.EditValue, Date).Year.ToString.Substring(2), False)
+                lFdf.Nahrad("Datum_zistenia_rok", CType(CType(Parameter4, TlacakHlasenieRZD).BDateEditOpravnyDatum.EditValue, Date).Year.ToString.Substring(2), False)
             End If
 
 
@@ -207,7 +207,7 @@ Partial Public Class ExportToFDFPam
 
         Dim lAktualnyDanovyUrad As tDanovyUrad = Nothing
         Dim lZodpovednaOsoba As tOsoba = Nothing
-        Dim lRokHlasenia As Integer = CType(Parameter4, pu.TlacakHlasenieRZD).RokHlasenia
+        Dim lRokHlasenia As Integer = CType(Parameter4, TlacakHlasenieRZD).RokHlasenia
         Dim lHlavnaOrganizacia As tOrganizacia
         ' Without a source object nothing is written to the form.
         If sourceObject Is Nothing Then Exit Sub
@@ -216,7 +216,7 @@ Partial Public Class ExportToFDFPam
         ' The dialog's array replaces the 26-element one declared above, so it must hold at least
         ' 28 entries, because indexes up to 27 are read below. Indexes 12 and 13 are never read;
         ' those rows come from the dialog edits instead.
-        lTabulka = CType(Parameter4, pu.TlacakHlasenieRZD).lTabulka
+        lTabulka = CType(Parameter4, TlacakHlasenieRZD).lTabulka
         HlavickaHlaseniaRZD(Parameter4, lZodpovednaOsoba, lRokHlasenia, lHlavnaOrganizacia, lAktualnyDanovyUrad)
 
         lFdf.Nahrad("pocet_stran_IV", lTabulka(20).ToString, False)
@@ -267,9 +267,9 @@ Partial Public Class ExportToFDFPam
         lFdf.Nahrad("C1_11", Math.Abs(Math.Truncate(lTabulka(11))).ToString, False)
         lFdf.Nahrad("C1_11d", String.Format("{0:0#}", Math.Abs(Math.Truncate((lTabulka(11) - Math.Truncate(lTabulka(11))) * 100))), False)
 
-        If CType(CType(Parameter4, pu.TlacakHlasenieRZD).BEnumGridLookUpEditDruhVykazu.EditValue, Integer) = 3 Then
-            Dim lHodnota12 As Decimal = CType(CType(Parameter4, pu.TlacakHlasenieRZD).BCalcEditHlasenieDRiadok12.EditValue, Decimal)
-            Dim lHodnota13 As Decimal = CType(CType(Parameter4, pu.TlacakHlasenieRZD).BCalcEditHlasenieDRiadok13.EditValue, Decimal)
+        If CType(CType(Parameter4, TlacakHlasenieRZD).BEnumGridLookUpEditDruhVykazu.EditValue, Integer) = 3 Then
+            Dim lHodnota12 As Decimal = CType(CType(Parameter4, TlacakHlasenieRZD).BCalcEditHlasenieDRiadok12.EditValue, Decimal)
+            Dim lHodnota13 As Decimal = CType(CType(Parameter4, TlacakHlasenieRZD).BCalcEditHlasenieDRiadok13.EditValue, Decimal)
 
             lFdf.Nahrad("C2_12z", IIf(lHodnota12 < 0, "-", "+").ToString, False)
             lFdf.Nahrad("C2_12", Math.Abs(Math.Truncate(lHodnota12)).ToString, False)

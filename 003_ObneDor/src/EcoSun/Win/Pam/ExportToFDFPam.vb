@@ -207,7 +207,7 @@ Namespace EcoSun.Win.Pam
                     ' give "202403".
                     lFdf.Nahrad("obdobie", String.Format("{0}{1}", CType(sourceObject, tVykazZdravotnaPoistovna).Rok, CType(sourceObject, tVykazZdravotnaPoistovna).Mesiac.ToString.PadLeft(2, CChar("0"))), False)
                     lFdf.Nahrad("druh", "N", False)
-                    If lOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+                    If lOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
                         lFdf.Nahrad("pravnaforma", "FO", False)
                     Else
                         lFdf.Nahrad("pravnaForma", "PO", False)
@@ -424,7 +424,7 @@ Namespace EcoSun.Win.Pam
             lFdf.Nahrad("z01", lRZP.RocneZD.VlastnaOrganizacia.DIC, False)
             ' A natural-person employer fills the name and title fields z02 to z04b. Any other
             ' employer fills only the company name z05.
-            If lRZP.RocneZD.VlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+            If lRZP.RocneZD.VlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
                 lFdf.Nahrad("z02", lRZP.RocneZD.VlastnaOrganizacia.FyzickaOsoba?.Priezvisko, True)
                 lFdf.Nahrad("z03", lRZP.RocneZD.VlastnaOrganizacia.FyzickaOsoba?.Meno, True)
                 lFdf.Nahrad("z04a", lRZP.RocneZD.VlastnaOrganizacia.FyzickaOsoba?.Titul?.Titul, True)

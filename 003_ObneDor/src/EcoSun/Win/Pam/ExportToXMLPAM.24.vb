@@ -86,7 +86,7 @@ Namespace EcoSun.Win.Pam
             pravnaForma = DirectCast(uow.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global?.VlastnaOrganizacia?.PravnaForma
             ' Both fo and po are always written. The branch for this subject type is filled and
             ' the other is left blank.
-            If DataSpolFun.MaHodnotu(vlastnaOrganizacia.PravnySubjekt) AndAlso vlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+            If DataSpolFun.MaHodnotu(vlastnaOrganizacia.PravnySubjekt) AndAlso vlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
                 lXml.StartElementText("fo")
                 lxml.ElementHodnotaText("priezvisko", vlastnaOrganizacia.FyzickaOsoba?.Priezvisko, True)
                 lxml.ElementHodnotaText("meno", vlastnaOrganizacia.FyzickaOsoba?.Meno, True)
@@ -130,7 +130,7 @@ Namespace EcoSun.Win.Pam
             lXml.StartElementText("sidlo")
             ' A natural person's seat comes from FyzickaOsoba.PostovaAdresa, and an organisation's
             ' from its own PostovaAdresa.
-            If DataSpolFun.MaHodnotu(vlastnaOrganizacia.PravnySubjekt) AndAlso vlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+            If DataSpolFun.MaHodnotu(vlastnaOrganizacia.PravnySubjekt) AndAlso vlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
                 If vlastnaOrganizacia?.FyzickaOsoba?.PostovaAdresa IsNot Nothing Then
                     lxml.ElementHodnotaText("ulica", vlastnaOrganizacia.FyzickaOsoba.PostovaAdresa.Ulica, True)
                     lxml.ElementHodnotaText("cislo", vlastnaOrganizacia.FyzickaOsoba.PostovaAdresa.Supisne, True)
@@ -243,7 +243,7 @@ Namespace EcoSun.Win.Pam
             End If
             lXml.EndElement()
 
-            If DataSpolFun.MaHodnotu(vlastnaOrganizacia.PravnySubjekt) AndAlso vlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+            If DataSpolFun.MaHodnotu(vlastnaOrganizacia.PravnySubjekt) AndAlso vlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
                 ' A natural person's phone uses Telefon.Cislo, while an organisation's uses
                 ' Telefon.CisloNormal.
                 If vlastnaOrganizacia.FyzickaOsoba?.Telefon IsNot Nothing Then

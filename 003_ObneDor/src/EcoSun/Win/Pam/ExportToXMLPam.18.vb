@@ -97,7 +97,7 @@ Partial Public Class ExportToXMLPam
 
         ' Physical-person employers fill fo and take their address from the person. Every other
         ' case, including an unset PravnySubjekt, fills po from the organization.
-        If DataSpolFun.MaHodnotu(xSubjekt.PravnySubjekt) AndAlso xSubjekt.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+        If DataSpolFun.MaHodnotu(xSubjekt.PravnySubjekt) AndAlso xSubjekt.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
             If xOrganizacia.FyzickaOsoba IsNot Nothing Then
                 root.hlavicka.fo.priezvisko = xOrganizacia.FyzickaOsoba.Priezvisko
                 root.hlavicka.fo.meno = xOrganizacia.FyzickaOsoba.Meno

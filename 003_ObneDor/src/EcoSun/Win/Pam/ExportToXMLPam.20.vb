@@ -93,7 +93,7 @@ Partial Public Class ExportToXMLPam
 
         ' Only an organization with PravnySubjekt set to FyzickaOsoba takes this branch; an unset
         ' PravnySubjekt is treated as a legal entity.
-        If DataSpolFun.MaHodnotu(lvlastnaOrganizacia.PravnySubjekt) AndAlso lvlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+        If DataSpolFun.MaHodnotu(lvlastnaOrganizacia.PravnySubjekt) AndAlso lvlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
 
             Me.lXml.StartElementText("fo")
 

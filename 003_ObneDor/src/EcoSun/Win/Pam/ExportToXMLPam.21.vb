@@ -42,7 +42,7 @@ Partial Public Class ExportToXMLPam
         Dim pf As tPravnaForma = CType(uow.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global?.VlastnaOrganizacia?.PravnaForma
         ' Only a natural person gets personal names. A legal entity, or a PravnySubjekt with no
         ' value, gets the business name and legal form.
-        If ObneDor.Fw.Data.DataSpolFun.MaHodnotu(lEORG.PravnySubjekt) AndAlso lEORG.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+        If ObneDor.Fw.Data.DataSpolFun.MaHodnotu(lEORG.PravnySubjekt) AndAlso lEORG.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
             If lEORG.FyzickaOsoba IsNot Nothing Then
                 lXml.SetNodeValue("priezvisko", lEORG.FyzickaOsoba?.Priezvisko)
                 lXml.SetNodeValue("meno", lEORG.FyzickaOsoba?.Meno)

@@ -65,7 +65,7 @@ Partial Public Class ExportToXMLPam
 
     ' A natural person fills fo and leaves po empty. Any other or unset subject does the reverse,
     ' so both elements are always present.
-    If DataSpolFun.MaHodnotu(lVlastnaOrganizacia.PravnySubjekt) AndAlso lVlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+    If DataSpolFun.MaHodnotu(lVlastnaOrganizacia.PravnySubjekt) AndAlso lVlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
       lXml.StartElementText("fo")
       lXml.ElementHodnotaText("priezvisko", lVlastnaOrganizacia.FyzickaOsoba?.Priezvisko, True)
       lXml.ElementHodnotaText("meno", lVlastnaOrganizacia.FyzickaOsoba?.Meno, True)
@@ -106,7 +106,7 @@ Partial Public Class ExportToXMLPam
     End If
 
     lXml.StartElementText("sidlo")
-    If DataSpolFun.MaHodnotu(lVlastnaOrganizacia.PravnySubjekt) AndAlso lVlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+    If DataSpolFun.MaHodnotu(lVlastnaOrganizacia.PravnySubjekt) AndAlso lVlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
       If lVlastnaOrganizacia?.FyzickaOsoba?.PostovaAdresa IsNot Nothing Then
         lXml.ElementHodnotaText("ulica", lVlastnaOrganizacia.FyzickaOsoba.PostovaAdresa.Ulica, True)
         lXml.ElementHodnotaText("cislo", lVlastnaOrganizacia.FyzickaOsoba.PostovaAdresa.Supisne, True)
@@ -220,7 +220,7 @@ Partial Public Class ExportToXMLPam
 
     ' A natural person's contacts come from FyzickaOsoba and use Telefon.Cislo. An organization's
     ' phone uses Telefon.CisloNormal instead.
-    If DataSpolFun.MaHodnotu(lVlastnaOrganizacia.PravnySubjekt) AndAlso lVlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+    If DataSpolFun.MaHodnotu(lVlastnaOrganizacia.PravnySubjekt) AndAlso lVlastnaOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
       If lVlastnaOrganizacia.FyzickaOsoba.Telefon IsNot Nothing Then
         lXml.ElementHodnotaText("tel", lVlastnaOrganizacia.FyzickaOsoba.Telefon.Cislo, True)
       Else

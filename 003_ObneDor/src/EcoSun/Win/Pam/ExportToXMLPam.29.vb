@@ -93,7 +93,7 @@ Partial Public Class ExportToXMLPam
 
       ' Both fo and po are always written. The branch that does not match the organisation's legal
       ' subject gets empty fields, so the element set stays the same for both kinds of employer.
-      If DataSpolFun.MaHodnotu(vlast_org.PravnySubjekt) AndAlso vlast_org.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+      If DataSpolFun.MaHodnotu(vlast_org.PravnySubjekt) AndAlso vlast_org.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
 
          lXml.StartElementText("fo")
 

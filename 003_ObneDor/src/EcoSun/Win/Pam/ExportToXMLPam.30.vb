@@ -86,7 +86,7 @@ Partial Public Class ExportToXMLPam
 
         ' For a natural person, fo is filled and po is written empty. For any other subject it is
         ' the other way round. Both elements are always written, in the same order.
-        If DataSpolFun.MaHodnotu(cVlastnaOrg.PravnySubjekt) AndAlso cVlastnaOrg.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+        If DataSpolFun.MaHodnotu(cVlastnaOrg.PravnySubjekt) AndAlso cVlastnaOrg.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
             lXml.StartElementText("fo")
             lXml.ElementHodnotaText("priezvisko", cVlastnaOrg.FyzickaOsoba?.Priezvisko, True)
             lXml.ElementHodnotaText("meno", cVlastnaOrg.FyzickaOsoba?.Meno, True)
@@ -133,7 +133,7 @@ Partial Public Class ExportToXMLPam
 
         lXml.StartElementText("sidlo")
 
-        If DataSpolFun.MaHodnotu(cVlastnaOrg.PravnySubjekt) AndAlso cVlastnaOrg.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+        If DataSpolFun.MaHodnotu(cVlastnaOrg.PravnySubjekt) AndAlso cVlastnaOrg.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
             If Not IsNothing(cVlastnaOrg?.FyzickaOsoba.PostovaAdresa) Then
                 lXml.ElementHodnotaText("ulica", cVlastnaOrg.FyzickaOsoba.PostovaAdresa.Ulica, True)
                 lXml.ElementHodnotaText("cislo", cVlastnaOrg.FyzickaOsoba.PostovaAdresa.Supisne, True)
@@ -269,7 +269,7 @@ Partial Public Class ExportToXMLPam
 
         ' The contact source follows the subject type. A natural person uses the person's phone
         ' Cislo, while an organization uses Telefon.CisloNormal.
-        If DataSpolFun.MaHodnotu(cVlastnaOrg.PravnySubjekt) AndAlso cVlastnaOrg.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+        If DataSpolFun.MaHodnotu(cVlastnaOrg.PravnySubjekt) AndAlso cVlastnaOrg.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
             If Not IsNothing(cVlastnaOrg.FyzickaOsoba.Telefon) Then
                 lXml.ElementHodnotaText("tel", cVlastnaOrg.FyzickaOsoba.Telefon.Cislo, True)
             Else

@@ -72,7 +72,7 @@ Partial Public Class ExportToXMLPam
 
         ' Only a natural person fills fo, and a legal entity fills po. Both elements are always
         ' written, the unused one with empty values.
-        If (Fw.Data.DataSpolFun.MaHodnotu(lOrganizacia.PravnySubjekt)) AndAlso (DirectCast(lOrganizacia.PravnySubjekt, EnumPravnySubjekt) = EnumPravnySubjekt.FyzickaOsoba) Then
+        If (Fw.Data.DataSpolFun.MaHodnotu(lOrganizacia.PravnySubjekt)) AndAlso (DirectCast(lOrganizacia.PravnySubjekt, EnumPravnySubjekt) = EnumPravnySubjekt.Fyzický) Then
             lXml.StartElementText("fo")
             lXml.ElementHodnotaText("priezvisko", lOrganizacia.FyzickaOsoba?.Priezvisko, True)
             lXml.ElementHodnotaText("meno", lOrganizacia.FyzickaOsoba?.Meno, True)

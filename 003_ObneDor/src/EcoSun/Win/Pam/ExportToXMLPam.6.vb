@@ -525,7 +525,7 @@ Namespace EcoSun.Win.Pam
 
             ' fOsoba is written only for an employer that is a natural person and has a person
             ' record.
-            If lOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba AndAlso lOrganizacia.FyzickaOsoba IsNot Nothing Then
+            If lOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický AndAlso lOrganizacia.FyzickaOsoba IsNot Nothing Then
                 lXml.StartElementText("fOsoba")
 
                 If Not String.IsNullOrEmpty(lOrganizacia.FyzickaOsoba.RodneCislo) Then

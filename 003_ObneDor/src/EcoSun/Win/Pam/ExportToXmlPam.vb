@@ -396,14 +396,14 @@ Namespace EcoSun.Win.Pam
             lXml.StartPrefixElementText("e", "ZiadatelTyp", Nothing)
             ' The applicant type and the PhysicalPerson block both depend on the legal form.
             ' CorporateBody is written for every applicant.
-            If lOrgVO.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+            If lOrgVO.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
                 ElementCodelist("CL010113", "FO", "Fyzická osoba")
             Else
                 ElementCodelist("CL010113", "PO", "Právnická osoba")
             End If
             lXml.EndElementText()
             lXml.StartPrefixElementText("e", "PersonData", Nothing)
-            If lOrgVO.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+            If lOrgVO.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
                 ' A natural-person organisation without a FyzickaOsoba record gets no
                 ' PhysicalPerson, phone or e-mail elements.
                 If lOrgVO.FyzickaOsoba Is Nothing = False Then

@@ -12,8 +12,8 @@ Partial Public Class TlacakHlasenieRZD
     Dim PokracovatELDP As Boolean = False
     Dim NoMainCollection As Boolean = False
 
-    Dim lTabulka(0 To 28) As Decimal
-    Dim RokHlasenia As Integer = 0
+    Public lTabulka(0 To 28) As Decimal
+    Public RokHlasenia As Integer = 0
 
 #End Region
 #Region "Konstruktory"

@@ -87,12 +87,12 @@ Partial Public Class TlacakPracZmluvy
                 For Each p As tPamPracovnyPomer In SelectedCollection
                     Dim lTlacakPol As New tTlacakPam(Uow)
                     lTlacakPol.PracovnyPomer = p
-                    Dim lOrgan As tOrganizacia = CType(UnitOfWorkEcoSun(Uow).AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
+                    Dim lOrgan As tOrganizacia = CType(CType(Uow, UnitOfWorkEcoSun).AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
                     If lOrgan IsNot Nothing Then
                         lTlacakPol.Pole1 = lOrgan.Nazov
                         lTlacakPol.Pole2 = lOrgan.PostovaAdresa?.CelaAdresa
                         lTlacakPol.Pole3 = lOrgan.ICO
-                        lTlacakPol.Pole4 = CType(UnitOfWorkEcoSun(Uow).AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VOStatutar1?.CeleMeno
+                        lTlacakPol.Pole4 = CType(CType(Uow, UnitOfWorkEcoSun).AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VOStatutar1?.CeleMeno
                     End If
                     If p.Zamestnanec IsNot Nothing Then
                         lTlacakPol.Pole5 = p.Zamestnanec.CeleMeno
@@ -148,12 +148,12 @@ Partial Public Class TlacakPracZmluvy
                     Dim lCountPlatKat As Integer = lTlacakPol.PlatoveKategorie.Count
                 End If
 
-                Dim lOrgan As tOrganizacia = CType(UnitOfWorkEcoSun(Uow).AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
+                Dim lOrgan As tOrganizacia = CType(CType(Uow, UnitOfWorkEcoSun).AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
                 If lOrgan IsNot Nothing Then
                     lTlacakPol.Pole1 = lOrgan.Nazov
                     lTlacakPol.Pole2 = lOrgan.FakturacnaAdresa?.CelaAdresa
                     lTlacakPol.Pole3 = lOrgan.ICO
-                    lTlacakPol.Pole4 = CType(UnitOfWorkEcoSun(Uow).AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VOStatutar1?.CeleMeno
+                    lTlacakPol.Pole4 = CType(CType(Uow, UnitOfWorkEcoSun).AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VOStatutar1?.CeleMeno
                 End If
                 MainCollection.Add(lTlacakPol)
             Case 27
@@ -166,12 +166,12 @@ Partial Public Class TlacakPracZmluvy
                 For Each p As tPamKmen In SelectedCollection
                     Dim lTlacakPol As New tTlacakPam(Uow)
                     lTlacakPol.Zamestnanec = p
-                    Dim lOrgan As tOrganizacia = CType(UnitOfWorkEcoSun(Uow).AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
+                    Dim lOrgan As tOrganizacia = CType(CType(Uow, UnitOfWorkEcoSun).AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
                     If lOrgan IsNot Nothing Then
                         lTlacakPol.Pole1 = lOrgan.Nazov
                         lTlacakPol.Pole2 = lOrgan.PostovaAdresa?.CelaAdresa
                         lTlacakPol.Pole3 = lOrgan.ICO
-                        lTlacakPol.Pole4 = CType(UnitOfWorkEcoSun(Uow).AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VOStatutar1?.CeleMeno
+                        lTlacakPol.Pole4 = CType(CType(Uow, UnitOfWorkEcoSun).AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VOStatutar1?.CeleMeno
                         lTlacakPol.Pole5 = lOrgan.Telefon?.Cislo
                         lTlacakPol.Pole6 = lOrgan.Mail?.Cislo
                         lTlacakPol.Pole7 = lOrgan.PostovaAdresa?.Mesto
@@ -180,7 +180,7 @@ Partial Public Class TlacakPracZmluvy
                     ' used elsewhere.
                     lTlacakPol.Pole8 = Now.ToShortDateString
 
-                    Dim lUzivatel As tUzivatel = CType(UnitOfWorkEcoSun(Uow).AplikaciaData, AplikaciaDataEcosun).AktualnyUzivatel
+                    Dim lUzivatel As tUzivatel = CType(CType(Uow, UnitOfWorkEcoSun).AplikaciaData, AplikaciaDataEcosun).AktualnyUzivatel
                     If lUzivatel IsNot Nothing Then
                         lTlacakPol.Pole10 = lUzivatel.CeleMeno
                     End If
@@ -244,7 +244,7 @@ Partial Public Class TlacakPracZmluvy
                 Dim lAktUzivatel As tUzivatel = Uow.AplikaciaData.AktualnyUzivatelFromUnit(Uow)
                 Dim lOsoba As tOsoba = Nothing
                 If lAktUzivatel IsNot Nothing Then
-                    lOsoba = CType(UnitOfWorkEcoSun(Uow).AplikaciaData, AplikaciaDataEcosun).AktualnaOsobaFromUnit(lAktUzivatel, Uow, Nothing)
+                    lOsoba = CType(CType(Uow, UnitOfWorkEcoSun).AplikaciaData, AplikaciaDataEcosun).AktualnaOsobaFromUnit(lAktUzivatel, Uow, Nothing)
                     If lOsoba IsNot Nothing Then
                         lKontaktnaOsoba = lOsoba.CeleMeno
                         If lOsoba.Telefon IsNot Nothing Then
@@ -259,7 +259,7 @@ Partial Public Class TlacakPracZmluvy
                 For Each p As tPamPracovnyPomer In SelectedCollection
                     Dim lTlacakPol As New tTlacakPam(Uow)
                     lTlacakPol.PracovnyPomer = p
-                    Dim lOrgan As tOrganizacia = CType(UnitOfWorkEcoSun(Uow).AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
+                    Dim lOrgan As tOrganizacia = CType(CType(Uow, UnitOfWorkEcoSun).AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
                     If lOrgan IsNot Nothing Then
                         lTlacakPol.Pole1 = lOrgan.Nazov
                         lTlacakPol.Pole2 = lOrgan.PostovaAdresa?.CelaAdresa

@@ -333,7 +333,7 @@ Partial Public Class TlacakVykazyZP
                 lOrganizacia = CType(Uow.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
                 ' Without an own organization, Parameter3 keeps whatever value it already had.
                 If Not IsNothing(lOrganizacia) Then
-                    If lOrganizacia.PravnySubjekt = EnumPravnySubjekt.FyzickaOsoba Then
+                    If lOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
                         parentTlacakParam.objtParametreReport.Parameter3 = "FO"
                     Else
                         parentTlacakParam.objtParametreReport.Parameter3 = "PO"
