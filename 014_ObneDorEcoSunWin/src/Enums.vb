@@ -117,6 +117,21 @@ Public Enum eGroupNastavenieTlace
     PodlaGridu
     Vlastne
     Nastavenia
+    ' g003f: 003's print forms' names of where printing was started (another version's framework); none of them is one of
+    ' the three cases 014 tells apart, so they are Nedefinovane here
+    <System.ComponentModel.Browsable(False)> [Default] = Nedefinovane
+    <System.ComponentModel.Browsable(False)> gMenu = Nedefinovane
+    <System.ComponentModel.Browsable(False)> gntPanel = Nedefinovane
+    <System.ComponentModel.Browsable(False)> Individual = Nedefinovane
+    <System.ComponentModel.Browsable(False)> Je_Nezadane_Nic = Nedefinovane
+    <System.ComponentModel.Browsable(False)> NAST_APLIK = Nedefinovane
+    <System.ComponentModel.Browsable(False)> NeurceneAzNaServeri = Nedefinovane
+    <System.ComponentModel.Browsable(False)> Paneltlac = Nedefinovane
+    <System.ComponentModel.Browsable(False)> prazdne = Nedefinovane
+    <System.ComponentModel.Browsable(False)> Rezim_Setup_vyber = Nedefinovane
+    <System.ComponentModel.Browsable(False)> Rezim_Tlac = Nedefinovane
+    <System.ComponentModel.Browsable(False)> Tlacidla = Nedefinovane
+    <System.ComponentModel.Browsable(False)> TlacidlaVOknePrehladuNoveInakosti = Nedefinovane
 End Enum
 
 Public Enum eNastavenieParamPrvku

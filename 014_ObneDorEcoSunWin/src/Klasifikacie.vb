@@ -100,4 +100,39 @@ Public Enum eTypTlaceniaTlacak
     Snap
     FDF
     ExcelObjektov
+    ' g003f: 003's print forms' names of their print kind (another version's framework). TlacakBase.SchovajTlacitko sets
+    ' TypTlacenia again from the tree item's image before it is read, so what a form sets in its constructor is the
+    ' default (Report) here
+    <System.ComponentModel.Browsable(False)> ES = Report
+    <System.ComponentModel.Browsable(False)> eTTT_ControlInFrameGridVybrane = Report
+    <System.ComponentModel.Browsable(False)> FormMasterDetail = Report
+    <System.ComponentModel.Browsable(False)> Individual = Report
+    <System.ComponentModel.Browsable(False)> KompletnyTlacak = Report
+    <System.ComponentModel.Browsable(False)> PamReportExportovatOznacene = Report
+    <System.ComponentModel.Browsable(False)> PamZamestnanci = Report
+    <System.ComponentModel.Browsable(False)> PDF_tlacenie_viacero_suborov = Report
+    <System.ComponentModel.Browsable(False)> PisomnaInformaciaPracPomer = Report
+    <System.ComponentModel.Browsable(False)> PraceVPc = Report
+    <System.ComponentModel.Browsable(False)> Pracovna = Report
+    <System.ComponentModel.Browsable(False)> PrevzatyReport = Report
+    <System.ComponentModel.Browsable(False)> PriamaTlac = Report
+    <System.ComponentModel.Browsable(False)> Priame_tlacenie = Report
+    <System.ComponentModel.Browsable(False)> PsomELDP = Report
+    <System.ComponentModel.Browsable(False)> ReportExpres = Report
+    <System.ComponentModel.Browsable(False)> SekciovyTlacak = Report
+    <System.ComponentModel.Browsable(False)> SpolocneParametre = Report
+    <System.ComponentModel.Browsable(False)> Tlac = Report
+    <System.ComponentModel.Browsable(False)> Tlacak = Report
+    <System.ComponentModel.Browsable(False)> tlacakExportPDF = Report
+    <System.ComponentModel.Browsable(False)> TlacakKolekcie = Report
+    <System.ComponentModel.Browsable(False)> TlacRozsirene = Report
+    <System.ComponentModel.Browsable(False)> TlacSestava = Report
+    <System.ComponentModel.Browsable(False)> Vyber = Report
+    <System.ComponentModel.Browsable(False)> Vybrane = Report
+    <System.ComponentModel.Browsable(False)> Vyplnacka = Report
+    <System.ComponentModel.Browsable(False)> XML_Prilohy = Report
+    <System.ComponentModel.Browsable(False)> XMpaperForm = Report
+    <System.ComponentModel.Browsable(False)> Zmluva = Report
+    <System.ComponentModel.Browsable(False)> Zostava = Report
+    <System.ComponentModel.Browsable(False)> Zostavovy_tlacak = Report
 End Enum

@@ -528,7 +528,7 @@ Public Class XMLHelper
         End If
 
     End Sub
-    Public Sub PrefixElementHodnotaText(in_Prefix As String, in_Element As String, in_Ns As String, in_Hodnota As String, Optional in_AjPrazdny As Boolean = False)
+    Public Sub PrefixElementHodnotaText(Optional in_Prefix As String = Nothing, Optional in_Element As String = Nothing, Optional in_Ns As String = Nothing, Optional in_Hodnota As String = Nothing, Optional in_AjPrazdny As Boolean = False)
         If Not String.IsNullOrEmpty(in_Element) AndAlso Not String.IsNullOrEmpty(in_Hodnota) Then
             xmlTextZapis.WriteElementString(in_Prefix, in_Element, in_Ns, in_Hodnota)
         ElseIf Not String.IsNullOrEmpty(in_Element) AndAlso in_AjPrazdny Then
@@ -540,7 +540,8 @@ Public Class XMLHelper
     ''' This can only add to an element whose start tag is still open, so call it before writing
     ''' that element's content.
     ''' </summary>
-    Public Sub ZapisAtributElementText(in_Prefix As String, in_LocalName As String, in_Ns As String, in_Value As String)
+    ' s14 g003f: 003's insurers' XML exports omit the prefix and namespace (lXml.ZapisAtributElementText(, "datUplatnenia", , ...)): all Optional
+    Public Sub ZapisAtributElementText(Optional in_Prefix As String = Nothing, Optional in_LocalName As String = Nothing, Optional in_Ns As String = Nothing, Optional in_Value As String = Nothing)
         xmlTextZapis.WriteAttributeString(in_Prefix, in_LocalName, in_Ns, in_Value)
     End Sub
     ''' <summary>

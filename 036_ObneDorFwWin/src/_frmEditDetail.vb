@@ -383,8 +383,8 @@ Public Class _frmEditDetail
     End Sub
 
     ''' <summary>Binds a text-like editor's EditValue to a property of the object.</summary>
-    Public Sub BindXpoTextEdit(ByVal ctrl As BaseEdit, ByVal vlastnost As String)
-        Naviaz(ctrl, "EditValue", vlastnost)
+    Public Sub BindXpoTextEdit(ByVal bTextEdit As BaseEdit, ByVal propertyName As String) ' s14 g003f: the names 003 EditRZD2022 passes by (bTextEdit:=, propertyName:=)
+        Naviaz(bTextEdit, "EditValue", propertyName)
     End Sub
 
     Public Sub BindXpoCheckEdit(ByVal ctrl As BaseEdit, ByVal vlastnost As String)
