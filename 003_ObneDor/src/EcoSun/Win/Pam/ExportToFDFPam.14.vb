@@ -126,28 +126,28 @@ Partial Public Class ExportToFDFPam
                 lFdf.Nahrad("Text" & lIndex.ToString, lPoradie.ToString, False)
                 lIndex += 1
                 ' ToString follows the current culture, so a decimal comma is replaced with a dot.
-                lFdf.Nahrad("Text" & lIndex.ToString, IIf(lZrazka.TypZrazky = enumTypZrazky.Exekucia And lZrazka.DruhZrazky < 2, lZrazka.Zrazka.ToString.Replace(",", "."), 0).ToString, False)
+                lFdf.Nahrad("Text" & lIndex.ToString, IIf(lZrazka.TypZrazky = enumTypZrazky.Povinné_zrážky And lZrazka.DruhZrazky < 2, lZrazka.Zrazka.ToString.Replace(",", "."), 0).ToString, False)
                 lIndex += 1
-                lFdf.Nahrad("Text" & lIndex.ToString, IIf(lZrazka.TypZrazky = enumTypZrazky.Exekucia And "2,3".Contains(lZrazka.DruhZrazky.ToString), lZrazka.Zostatok.ToString.Replace(",", "."), 0).ToString, False)
+                lFdf.Nahrad("Text" & lIndex.ToString, IIf(lZrazka.TypZrazky = enumTypZrazky.Povinné_zrážky And "2,3".Contains(lZrazka.DruhZrazky.ToString), lZrazka.Zostatok.ToString.Replace(",", "."), 0).ToString, False)
                 lIndex += 1
-                lFdf.Nahrad("Text" & lIndex.ToString, IIf(lZrazka.TypZrazky = enumTypZrazky.Exekucia And lZrazka.DruhZrazky < 4, lZrazka.Zrazene.ToString.Replace(",", "."), 0).ToString, False)
+                lFdf.Nahrad("Text" & lIndex.ToString, IIf(lZrazka.TypZrazky = enumTypZrazky.Povinné_zrážky And lZrazka.DruhZrazky < 4, lZrazka.Zrazene.ToString.Replace(",", "."), 0).ToString, False)
                 lIndex += 1
                 ' And binds tighter than Or, so this reads as (Exekucia and kind above 3) or
                 ' Dohoda.
-                lFdf.Nahrad("Text" & lIndex.ToString, IIf(lZrazka.TypZrazky = enumTypZrazky.Exekucia And lZrazka.DruhZrazky > 3 Or lZrazka.TypZrazky = enumTypZrazky.Dohoda, lZrazka.Zostatok.ToString.Replace(",", "."), 0).ToString, False)
+                lFdf.Nahrad("Text" & lIndex.ToString, IIf(lZrazka.TypZrazky = enumTypZrazky.Povinné_zrážky And lZrazka.DruhZrazky > 3 Or lZrazka.TypZrazky = enumTypZrazky.Dohoda, lZrazka.Zostatok.ToString.Replace(",", "."), 0).ToString, False)
                 lIndex += 1
-                lFdf.Nahrad("Text" & lIndex.ToString, IIf(lZrazka.TypZrazky = enumTypZrazky.Exekucia And lZrazka.DruhZrazky > 3 Or lZrazka.TypZrazky = enumTypZrazky.Dohoda, lZrazka.Zrazene.ToString.Replace(",", "."), 0).ToString, False)
+                lFdf.Nahrad("Text" & lIndex.ToString, IIf(lZrazka.TypZrazky = enumTypZrazky.Povinné_zrážky And lZrazka.DruhZrazky > 3 Or lZrazka.TypZrazky = enumTypZrazky.Dohoda, lZrazka.Zrazene.ToString.Replace(",", "."), 0).ToString, False)
                 lIndex += 1
-                lFdf.Nahrad("Text" & lIndex.ToString, IIf(lZrazka.TypZrazky = enumTypZrazky.Exekucia And lZrazka.DruhZrazky > 3 Or lZrazka.TypZrazky = enumTypZrazky.Dohoda, lZrazka.Zrazka.ToString.Replace(",", "."), 0).ToString, False)
+                lFdf.Nahrad("Text" & lIndex.ToString, IIf(lZrazka.TypZrazky = enumTypZrazky.Povinné_zrážky And lZrazka.DruhZrazky > 3 Or lZrazka.TypZrazky = enumTypZrazky.Dohoda, lZrazka.Zrazka.ToString.Replace(",", "."), 0).ToString, False)
                 lIndex += 1
                 lFdf.Nahrad("Text" & lIndex.ToString, lZrazka.Popis, True)
                 lIndex += 1
                 If Not IsNothing(lZrazka.Veritel) Then lFdf.Nahrad("Text" & lIndex.ToString, DirectCast(lZrazka.Veritel, tOrganizaciaBase).Nazov, True)
                 lIndex += 1
             Else
-                lPoznamka &= String.Concat("Bežné výživ: ", IIf(lZrazka.TypZrazky = enumTypZrazky.Exekucia And lZrazka.DruhZrazky < 2, lZrazka.Zrazka.ToString, "\t"), "  Dlžné výživ: ", IIf(lZrazka.TypZrazky = enumTypZrazky.Exekucia And "2,3".Contains(lZrazka.DruhZrazky.ToString), lZrazka.Zostatok.ToString("n2"), "\t"), "  Zrazené: ", IIf(lZrazka.TypZrazky = enumTypZrazky.Exekucia And lZrazka.DruhZrazky < 4, lZrazka.Zrazene.ToString("n2"), "\t"))
-                lPoznamka &= String.Concat("  Ostat: ", IIf(lZrazka.TypZrazky = enumTypZrazky.Exekucia And lZrazka.DruhZrazky > 3 Or lZrazka.TypZrazky = enumTypZrazky.Dohoda, lZrazka.Zostatok.ToString, 0), "  Zrazené: ", IIf(lZrazka.TypZrazky = enumTypZrazky.Exekucia And lZrazka.DruhZrazky > 3 Or lZrazka.TypZrazky = enumTypZrazky.Dohoda, lZrazka.Zrazene.ToString("n2"), "\t"))
-                lPoznamka &= String.Concat("  Mes.zrážka: ", IIf(lZrazka.TypZrazky = enumTypZrazky.Exekucia And lZrazka.DruhZrazky > 3 Or lZrazka.TypZrazky = enumTypZrazky.Dohoda, lZrazka.Zrazka.ToString, 0), "\r\n")
+                lPoznamka &= String.Concat("Bežné výživ: ", IIf(lZrazka.TypZrazky = enumTypZrazky.Povinné_zrážky And lZrazka.DruhZrazky < 2, lZrazka.Zrazka.ToString, "\t"), "  Dlžné výživ: ", IIf(lZrazka.TypZrazky = enumTypZrazky.Povinné_zrážky And "2,3".Contains(lZrazka.DruhZrazky.ToString), lZrazka.Zostatok.ToString("n2"), "\t"), "  Zrazené: ", IIf(lZrazka.TypZrazky = enumTypZrazky.Povinné_zrážky And lZrazka.DruhZrazky < 4, lZrazka.Zrazene.ToString("n2"), "\t"))
+                lPoznamka &= String.Concat("  Ostat: ", IIf(lZrazka.TypZrazky = enumTypZrazky.Povinné_zrážky And lZrazka.DruhZrazky > 3 Or lZrazka.TypZrazky = enumTypZrazky.Dohoda, lZrazka.Zostatok.ToString, 0), "  Zrazené: ", IIf(lZrazka.TypZrazky = enumTypZrazky.Povinné_zrážky And lZrazka.DruhZrazky > 3 Or lZrazka.TypZrazky = enumTypZrazky.Dohoda, lZrazka.Zrazene.ToString("n2"), "\t"))
+                lPoznamka &= String.Concat("  Mes.zrážka: ", IIf(lZrazka.TypZrazky = enumTypZrazky.Povinné_zrážky And lZrazka.DruhZrazky > 3 Or lZrazka.TypZrazky = enumTypZrazky.Dohoda, lZrazka.Zrazka.ToString, 0), "\r\n")
             End If
             lPoradie += 1
         Next

@@ -442,7 +442,7 @@ Namespace EcoSun.Win.Pam
                     ' The Aliance variant and any unlisted law value map to "1", the same as the
                     ' Labour Code.
                     Select Case pPomer.PracovnyPomerPodlaZakona
-                        Case EnumPracovnyPomerPodlaZakona.Zakonnik_prace
+                        Case EnumPracovnyPomerPodlaZakona.Podľa_zákonníka_práce
                             zamestnanec.zakon = "1"
                         Case EnumPracovnyPomerPodlaZakona.StZ_346_1990_Zb
                             zamestnanec.zakon = "2"

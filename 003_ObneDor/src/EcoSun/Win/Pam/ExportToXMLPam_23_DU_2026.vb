@@ -81,7 +81,7 @@ Namespace EcoSun.Win.Pam
 
 
       ' ak je to zamestnavatel (vlastna org.) a je pravny subjekt FO
-      If DataSpolFun.MaHodnotu(naSpravcovi.PravnySubjekt) = True AndAlso naSpravcovi.PravnySubjekt = EnumPravnySubjekt.FO Then
+      If DataSpolFun.MaHodnotu(naSpravcovi.PravnySubjekt) = True AndAlso naSpravcovi.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
         If naSpravcovi.FyzickaOsoba IsNot Nothing Then
           dp.hlavicka.fo.priezvisko = naSpravcovi.FyzickaOsoba.Priezvisko
           dp.hlavicka.fo.meno = naSpravcovi.FyzickaOsoba.Meno

@@ -42,7 +42,7 @@ Public Class TlacakObdobie
         ' Add any initialization after the InitializeComponent() call.
         BImageComboBoxEditTriedenie.SetParams(Nothing, Nothing, GetType(enumTriedeniePriemery), False)
         ' The default sort is by HS and then contract number.
-        BImageComboBoxEditTriedenie.EditValue = enumTriedeniePriemery.PodlaHSaCislaPP
+        BImageComboBoxEditTriedenie.EditValue = enumTriedeniePriemery.HS_ČíslaPP
         Me.TypTlacenia = eTypTlaceniaTlacak.ReportExpres
         ' The panel works in its own unit of work, and every collection it builds loads through
         ' it.
@@ -185,7 +185,7 @@ Public Class TlacakObdobie
                         oCriteria = CriteriaOperator.Parse(String.Format("{0}=? And {1}=? And {2} > 0", "Mesiac", "Rok", "NaUcet"), BCalcEditMesiac.EditValue, BCalcEditRok.EditValue)
                         oSortProperty = New SortProperty("PracPomer.Cislo", DevExpress.Xpo.DB.SortingDirection.Ascending)
                     ElseIf lTypCollection Is GetType(tPamPracovnyPomer) And oTlacakTree.Index = 9 Then
-                        oCriteria = CriteriaOperator.Parse(String.Format("{0}=? and ({1}>=? Or IsNull({2}))", "PracPomerNaDobu", "Koniec", "Koniec"), EnumPracovnyPomerNaDobu.Neurcita, New Date(CInt(BCalcEditRok.EditValue), CInt(BCalcEditMesiac.EditValue), 1))
+                        oCriteria = CriteriaOperator.Parse(String.Format("{0}=? and ({1}>=? Or IsNull({2}))", "PracPomerNaDobu", "Koniec", "Koniec"), EnumPracovnyPomerNaDobu.Neurčitú, New Date(CInt(BCalcEditRok.EditValue), CInt(BCalcEditMesiac.EditValue), 1))
                         oSortProperty = New SortProperty(String.Format("{0}", "Cislo"), DevExpress.Xpo.DB.SortingDirection.Ascending)
                     ElseIf lTypCollection Is GetType(tPamPracovnyPomer) Then
                         Dim fFirstDate As New Date(CInt(BCalcEditRok.EditValue), CInt(BCalcEditMesiac.EditValue), 1)
@@ -205,12 +205,12 @@ Public Class TlacakObdobie
                         ' Only this branch fills oSortCollection. Every other branch uses the
                         ' single oSortProperty instead.
                         Select Case CType(BImageComboBoxEditTriedenie.EditValue, enumTriedeniePriemery)
-                            Case enumTriedeniePriemery.PodlaMena
+                            Case enumTriedeniePriemery.Priezviska
                                 oSortCollection.Add(New SortProperty(String.Format("{0}.{1}.{2}", "PracPomer", "Zamestnanec", "Priezvisko"), DevExpress.Xpo.DB.SortingDirection.Ascending))
-                            Case enumTriedeniePriemery.PodlaHSaMena
+                            Case enumTriedeniePriemery.HS_Priezviska
                                 oSortCollection.Add(New SortProperty(String.Format("{0}.{1}.{2}.{3}", "PracPomer", "Parametre", "HS", "Cislo"), DevExpress.Xpo.DB.SortingDirection.Ascending))
                                 oSortCollection.Add(New SortProperty(String.Format("{0}.{1}.{2}", "PracPomer", "Zamestnanec", "Priezvisko"), DevExpress.Xpo.DB.SortingDirection.Ascending))
-                            Case enumTriedeniePriemery.PodlaHSaCislaPP
+                            Case enumTriedeniePriemery.HS_ČíslaPP
                                 oSortCollection.Add(New SortProperty(String.Format("{0}.{1}.{2}.{3}", "PracPomer", "Parametre", "HS", "Cislo"), DevExpress.Xpo.DB.SortingDirection.Ascending))
                                 oSortCollection.Add(New SortProperty(String.Format("{0}.{1}", "PracPomer", "Cislo"), DevExpress.Xpo.DB.SortingDirection.Ascending))
                             Case Else
@@ -368,7 +368,7 @@ Public Class TlacakObdobie
                     PripravMainKolekciuPodlaTypu(odkial, GetType(tPamMzdyVypocet))
                     ' Sorts that group by HS use the first layout and all other sorts use the
                     ' second.
-                    If (CType(BImageComboBoxEditTriedenie.EditValue, enumTriedeniePriemery) = enumTriedeniePriemery.PodlaHSaMena OrElse CType(BImageComboBoxEditTriedenie.EditValue, enumTriedeniePriemery) = enumTriedeniePriemery.PodlaHSaCislaPP) Then
+                    If (CType(BImageComboBoxEditTriedenie.EditValue, enumTriedeniePriemery) = enumTriedeniePriemery.HS_Priezviska OrElse CType(BImageComboBoxEditTriedenie.EditValue, enumTriedeniePriemery) = enumTriedeniePriemery.HS_ČíslaPP) Then
                         lRptName = "RPT_SkratenaVyplatnaListina"
                         PripravReport(lRptName, oTlacakTree.NodeNazov, Nothing, Nothing, Nothing, Nothing, False)
                     Else

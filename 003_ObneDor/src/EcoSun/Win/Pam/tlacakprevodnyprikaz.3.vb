@@ -25,25 +25,25 @@ Partial Public Class TlacakPrevodnyPrikaz
         ' querying again.
         For Each d In (From p In polozky Select p.DruhPamUhrady).ToList
             Select Case d
-                Case enumDruhPamUhrady.DaneZPrijmu
+                Case enumDruhPamUhrady.Daň
                     If Me.BCheckEditDan.Checked Then Return True
-                Case enumDruhPamUhrady.ZdravotneOdvodySpolu
+                Case enumDruhPamUhrady.Zdravotné
                     If Me.BCheckEditZdravotne.Checked Then Return True
-                Case enumDruhPamUhrady.ZpDividendy
+                Case enumDruhPamUhrady.Zdravotné_dividendy
                     If Me.BCheckEditZpDividendy.Checked Then Return True
-                Case enumDruhPamUhrady.SocialnyFondMVPP
+                Case enumDruhPamUhrady.Sociálne_pravidelný
                     If Me.BCheckEditSocialnaMVPP.Checked Then Return True
-                Case enumDruhPamUhrady.SocialnyFondNepravidelnyPrijem
+                Case enumDruhPamUhrady.Sociálne_nepravidelný
                     If Me.BCheckEditSocialneNepravidelny.Checked Then Return True
-                Case enumDruhPamUhrady.Hypoteka
+                Case enumDruhPamUhrady.Zrážky
                     If Me.BCheckEditZrazky.Checked Then Return True
                 Case enumDruhPamUhrady.DDS
                     If Me.BCheckEditDDS.Checked Then Return True
                 Case enumDruhPamUhrady.SOLLATRA
                     If Me.BCheckEditSOLLATRA.Checked Then Return True
-                Case enumDruhPamUhrady.SporenieNaOdbory
+                Case enumDruhPamUhrady.Odbory
                     If Me.BCheckEditOdbory.Checked Then Return True
-                Case enumDruhPamUhrady.SocialnyFond
+                Case enumDruhPamUhrady.Sociálny_fond
                     If Me.BCheckEditSocialnyFond.Checked Then Return True
             End Select
         Next

@@ -284,15 +284,15 @@ Public Class TlacakPriemery
                     Dim lSorting As New SortingCollection()
                     Dim lReport As String = "RPT_NahradyPodlaCislaPP"
                     Select Case CType(BImageComboBoxEditTriedenie.EditValue, enumTriedeniePriemery)
-                        Case enumTriedeniePriemery.CisloPP
+                        Case enumTriedeniePriemery.ČíslaPP
                             lSorting.Add(New SortProperty($"{NameOf(tTlacak.PoleCisloPP)}", SortingDirection.Ascending))
-                        Case enumTriedeniePriemery.MenaPriezviskoPPu
+                        Case enumTriedeniePriemery.Priezviska
                             lSorting.Add(New SortProperty($"{NameOf(tTlacak.Pole2)}", SortingDirection.Ascending))
-                        Case enumTriedeniePriemery.PoloHlavna_SE
+                        Case enumTriedeniePriemery.HS_ČíslaPP
                             lSorting.Add(New SortProperty($"{NameOf(tTlacak.Pole3)}", SortingDirection.Ascending))
                             ' Rows with the same HS number are ordered by relation number.
                             lSorting.Add(New SortProperty($"{NameOf(tTlacak.PoleCisloPP)}", SortingDirection.Ascending))
-                        Case enumTriedeniePriemery.HlavnaPriezvisko
+                        Case enumTriedeniePriemery.HS_Priezviska
                             lSorting.Add(New SortProperty($"{NameOf(tTlacak.Pole3)}", SortingDirection.Ascending))
                             lSorting.Add(New SortProperty($"{NameOf(tTlacak.Pole2)}", SortingDirection.Ascending))
                     End Select
@@ -309,14 +309,14 @@ Public Class TlacakPriemery
                     Dim SortProperty As SortProperty = Nothing
                     Dim SortProperty2 As SortProperty = Nothing
                     Select Case CType(BImageComboBoxEditTriedenie.EditValue, enumTriedeniePriemery)
-                        Case enumTriedeniePriemery.CisloPP
+                        Case enumTriedeniePriemery.ČíslaPP
                             SortProperty = New SortProperty($"{NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Cislo)}", SortingDirection.Ascending)
-                        Case enumTriedeniePriemery.MenaPriezviskoPPu
+                        Case enumTriedeniePriemery.Priezviska
                             SortProperty = New SortProperty($"{NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tOsoba.PriezviskoMenoTitul)}", SortingDirection.Ascending)
-                        Case enumTriedeniePriemery.PoloHlavna_SE
+                        Case enumTriedeniePriemery.HS_ČíslaPP
                             SortProperty = New SortProperty($"{NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamPracovnyPomerParametre.HS)}.{NameOf(tHS.Cislo)}", SortingDirection.Ascending)
                             SortProperty2 = New SortProperty($"{NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Cislo)}", SortingDirection.Ascending)
-                        Case enumTriedeniePriemery.HlavnaPriezvisko
+                        Case enumTriedeniePriemery.HS_Priezviska
                             SortProperty = New SortProperty($"{NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamPracovnyPomerParametre.HS)}.{NameOf(tHS.Cislo)}", SortingDirection.Ascending)
                             SortProperty2 = New SortProperty($"{NameOf(tPamMzdyVypocet.PracPomer)}.{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tOsoba.PriezviskoMenoTitul)}", SortingDirection.Ascending)
                         Case Else
