@@ -92,7 +92,7 @@ Public Class EditPamOdmenyObdobie
         BindImageComboBoxEditEnum(BImageComboBoxEditTypGenerOdmeny, GetType(enumTypGenerovanejOdmeny), NameOf(tPamObdobiePreOdmeny.TypGenerovanejOdmeny), False)
         ' Item values must be set before the binding below, otherwise EditValue would not map to
         ' AkoZaokruhlitOdmeny.
-        BRadioGroupZaokruhlenie.Properties.Items(0).Value = AkoZaokruhlitOdmeny.CeleCislo
+        BRadioGroupZaokruhlenie.Properties.Items(0).Value = AkoZaokruhlitOdmeny.Celé_číslo
         BRadioGroupZaokruhlenie.Properties.Items(1).Value = AkoZaokruhlitOdmeny.Desatiny
         BRadioGroupZaokruhlenie.Properties.Items(2).Value = AkoZaokruhlitOdmeny.Stotiny
 

@@ -161,13 +161,13 @@ Public Class GridAnalyzaOdmenovania
         lcgMedian.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 
         Select Case lZaznam.TypAnalyzy
-            Case enumTypAnalyzy.Rozdiel
+            Case enumTypAnalyzy.Rozdiely_odmenovania
                 Me.ActiveControl = UPanelGridVysledokRozdiel
                 lcgRozdiely.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-            Case enumTypAnalyzy.Kvartil
+            Case enumTypAnalyzy.Kvartilove_pasmo
                 Me.ActiveControl = UPanelGridVysledokKvartil
                 lcgKvartil.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-            Case enumTypAnalyzy.Median
+            Case enumTypAnalyzy.Median_urovne
                 Me.ActiveControl = UPanelGridVysledokMedian
                 lcgMedian.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             ' An analysis type outside the three known values shows the pay-gap tab.
