@@ -124,10 +124,10 @@ Public Class EditPlanovaciKalendar
         ' Keys are enum names with underscores turned into spaces, matching the subjects written
         ' for shifts. Load must run only once, because adding a key again throws.
         SmenaToInt.Add(enumDruhSmeny.Neurcene.ToString, enumDruhSmeny.Neurcene)
-        SmenaToInt.Add(enumDruhSmeny.Ranna_od_06_do_14.ToString.Replace("_", " "), enumDruhSmeny.Ranna_od_06_do_14)
-        SmenaToInt.Add(enumDruhSmeny.Poobedna_od_14_do_22.ToString.Replace("_", " "), enumDruhSmeny.Poobedna_od_14_do_22)
-        SmenaToInt.Add(enumDruhSmeny.Nocna_od_22_do_06.ToString.Replace("_", " "), enumDruhSmeny.Nocna_od_22_do_06)
-        SmenaToInt.Add(enumDruhSmeny.Denna_od_08_do_16.ToString.Replace("_", " "), enumDruhSmeny.Denna_od_08_do_16)
+        SmenaToInt.Add(enumDruhSmeny.Ranná_smena.ToString.Replace("_", " "), enumDruhSmeny.Ranná_smena)
+        SmenaToInt.Add(enumDruhSmeny.Poobedňajšia_smena.ToString.Replace("_", " "), enumDruhSmeny.Poobedňajšia_smena)
+        SmenaToInt.Add(enumDruhSmeny.Nočná_smena.ToString.Replace("_", " "), enumDruhSmeny.Nočná_smena)
+        SmenaToInt.Add(enumDruhSmeny.Denná_smena.ToString.Replace("_", " "), enumDruhSmeny.Denná_smena)
         Me.NerobReload = True
     End Sub
 
@@ -565,14 +565,14 @@ Public Class EditPlanovaciKalendar
     Private Function TextNaDruhSmeny(ByVal in_Text As String) As enumDruhSmeny
         TextNaDruhSmeny = enumDruhSmeny.Neurcene
         Select Case in_Text
-            Case enumDruhSmeny.Ranna_od_06_do_14.ToString.Replace("_", " ")
-                TextNaDruhSmeny = enumDruhSmeny.Ranna_od_06_do_14
-            Case enumDruhSmeny.Poobedna_od_14_do_22.ToString.Replace("_", " ")
-                TextNaDruhSmeny = enumDruhSmeny.Poobedna_od_14_do_22
-            Case enumDruhSmeny.Nocna_od_22_do_06.ToString.Replace("_", " ")
-                TextNaDruhSmeny = enumDruhSmeny.Nocna_od_22_do_06
-            Case enumDruhSmeny.Denna_od_08_do_16.ToString.Replace("_", " ")
-                TextNaDruhSmeny = enumDruhSmeny.Denna_od_08_do_16
+            Case enumDruhSmeny.Ranná_smena.ToString.Replace("_", " ")
+                TextNaDruhSmeny = enumDruhSmeny.Ranná_smena
+            Case enumDruhSmeny.Poobedňajšia_smena.ToString.Replace("_", " ")
+                TextNaDruhSmeny = enumDruhSmeny.Poobedňajšia_smena
+            Case enumDruhSmeny.Nočná_smena.ToString.Replace("_", " ")
+                TextNaDruhSmeny = enumDruhSmeny.Nočná_smena
+            Case enumDruhSmeny.Denná_smena.ToString.Replace("_", " ")
+                TextNaDruhSmeny = enumDruhSmeny.Denná_smena
         End Select
     End Function
 
