@@ -12,8 +12,8 @@ Partial Public Class TlacakHlasenieRZD
     Dim PokracovatELDP As Boolean = False
     Dim NoMainCollection As Boolean = False
 
-    Dim lTabulka(0 To 28) As Decimal
-    Dim RokHlasenia As Integer = 0
+    Public lTabulka(0 To 28) As Decimal
+    Public RokHlasenia As Integer = 0
 
 #End Region
 #Region "Konstruktory"
@@ -55,7 +55,7 @@ Partial Public Class TlacakHlasenieRZD
 
 #End Region
 #Region "Override BaseForm overridable routines"
-    Public Overrides Function Tlac(odkial As Enumgen.eGroupNastavenieTlace, cotlacim As eTypTlace) As Boolean
+    Public Overrides Function Tlac(odkial As eGroupNastavenieTlace, cotlacim As eTypTlace) As Boolean
         ' This is the application year itself, one more than RokHlasenia. It selects the form
         ' version and goes into the heading.
         Dim lRokInteger As Integer = CType(CType(AplikaciaData, AplikaciaDataEcosun).ROT.AppRok.Rok, Integer)
