@@ -50,7 +50,7 @@ Public Class TlacakKartaMajetku
     '-----------------------------------------------------------------------------------------------------------------------------
     Public Overrides Function Tlac(ByVal odkial As eGroupNastavenieTlace, lcotlacim As eTypTlace) As Boolean
         If MyBase.Tlac(odkial, lcotlacim) Then
-            OdkialTlacim = eGroupNastavenieTlace.ZiadnyVyznam
+            OdkialTlacim = eGroupNastavenieTlace.PodlaGridu
             Select Case oTlacakTree.ParentIndex
                 Case 910
                     PripravReport("RPT_Majetok_KartaMajetku", oTlacakTree.NodeNazov, Nothing, Nothing, Nothing, Nothing, False)
@@ -64,7 +64,7 @@ Public Class TlacakKartaMajetku
     End Function
 
     Public Overrides Sub ChcemPridatVlastne()
-        If oTlacakTree.TypStav = eTypStav.ZmenenyTlacak Then
+        If oTlacakTree.TypStav = eTypStav.MaVlastne Then
             Select Case oTlacakTree.ParentIndex
                 Case 910
                     PridajVlastne(oTlacakTree, "RPT_Majetok_KartaMajetku")
@@ -105,9 +105,9 @@ Public Class TlacakKartaMajetku
             Dim lColl = rpt.rpt.XpCollectionSun1
             Dim lCriteria As CriteriaOperator
             If oTlacakTree.ParentIndex = 913 Then  'zaradovaci protokol
-                lCriteria = CriteriaOperator.Parse("[Pohyby][[DruhPohybu.Typ] In (?, ?)]", eTypPohybuMajetok.ZaradenieMajetkuNaZCinnejUCt, eTypPohybuMajetok.ZaradenieNedokonceneHIM)
+                lCriteria = CriteriaOperator.Parse("[Pohyby][[DruhPohybu.Typ] In (?, ?)]", eTypPohybuMajetok.Zaradenie, eTypPohybuMajetok.ZaradenieOdpisovanehoMajetku)
             Else  'vyradovaci protokol
-                lCriteria = CriteriaOperator.Parse("[Pohyby][[DruhPohybu.Typ] = ?]", eTypPohybuMajetok.VyradenieMajetku)
+                lCriteria = CriteriaOperator.Parse("[Pohyby][[DruhPohybu.Typ] = ?]", eTypPohybuMajetok.Vyradenie)
             End If
             ' The protocol condition is ANDed onto the existing filter, so any row restriction
             ' stays. Only assets with at least one movement of the protocol's type remain.
@@ -128,7 +128,7 @@ Public Class TlacakKartaMajetku
         For Each lOdpisMajetok As tOdpisovanyMajetok In dataPreTlac
             Dim vstupnaCenaU = 0D, vstupnaCenaD = 0D
             For Each lPohyb As tPohybMajetok In lOdpisMajetok.Pohyby.Cast(Of tPohybMajetok)().OrderBy(Function(x) x.Datum)
-                Dim toVyradenie = cenyPredVyradenim AndAlso lPohyb.DruhPohybu IsNot Nothing AndAlso lPohyb.DruhPohybu.Typ = eTypPohybuMajetok.VyradenieMajetku
+                Dim toVyradenie = cenyPredVyradenim AndAlso lPohyb.DruhPohybu IsNot Nothing AndAlso lPohyb.DruhPohybu.Typ = eTypPohybuMajetok.Vyradenie
                 If toVyradenie Then
                     lPohyb.VstupnaCenaUctovna = vstupnaCenaU
                     lPohyb.VstupnaCenaDanova = vstupnaCenaD

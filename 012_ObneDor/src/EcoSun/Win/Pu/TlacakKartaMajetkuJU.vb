@@ -27,7 +27,7 @@ Public Class TlacakKartaMajetkuJU
 
     Public Sub New(ByVal lParamParEcoSun As TlacakParametreEcoSun, ByVal lstruTlacakTree As TlacakForm.TlacakTreeItem, ByVal lAplikaciaWinEcoSun As AplikaciaWinEcoSun)
         MyBase.New(lParamParEcoSun, lstruTlacakTree, lAplikaciaWinEcoSun)
-        uPanelSpustenia = lParamParEcoSun.Panel()
+        uPanelSpustenia = lParamParEcoSun.Panel
         lObjektRadiaVybery = New ObjektRadioVyberyKartaMajetkuJU(uPanelSpustenia)
         InitializeComponent()
     End Sub
@@ -52,7 +52,7 @@ Public Class TlacakKartaMajetkuJU
     End Function
 
     Public Overrides Sub ChcemPridatVlastne()
-        If oTlacakTree.TypStav = eTypStav.Chceme Then
+        If oTlacakTree.TypStav = eTypStav.MaVlastne Then
 
             Select Case oTlacakTree.ParentIndex
                 Case 910

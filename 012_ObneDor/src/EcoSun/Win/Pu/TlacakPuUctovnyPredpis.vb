@@ -49,10 +49,10 @@ Public Class TlacakPuUctovnyPredpis
     Public Overrides Function Tlac(ByVal odkial As eGroupNastavenieTlace, ByVal cotlacim As eTypTlace) As Boolean
         If MyBase.Tlac(odkial, cotlacim) Then
             If lObjektRadiaVybery.VyberZGridu = eAkeZaznamyGridu.akeXZaznamov Then
-                OdkialTlacim = eGroupNastavenieTlace.enztZoznamu
+                OdkialTlacim = eGroupNastavenieTlace.Vlastne
                 PripravMainKolekciu(odkial)
             Else
-                OdkialTlacim = eGroupNastavenieTlace.enztDefault
+                OdkialTlacim = eGroupNastavenieTlace.PodlaGridu
 
             End If
             ' 801 and 1001 share one report; any other ParentIndex prepares no report.
@@ -74,7 +74,7 @@ Public Class TlacakPuUctovnyPredpis
     ''' Report names must match those used in Tlac for the same ParentIndex.
     ''' </summary>
     Public Overrides Sub ChcemPridatVlastne()
-        If oTlacakTree.TypStav = eTypStav.VlastnyReport Then
+        If oTlacakTree.TypStav = eTypStav.MaVlastne Then
             Select Case oTlacakTree.ParentIndex
                 Case 801, 1001
                     MyBase.PridajVlastne(oTlacakTree, "RPT_PU_UctovnyPredpis")
