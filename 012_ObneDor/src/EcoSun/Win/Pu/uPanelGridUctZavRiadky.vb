@@ -79,7 +79,7 @@ Public Class uPanelGridUctZavRiadky
 
         ' A plan report uses the same switch for entering plan values, so only the caption
         ' changes.
-        If Vykaz?.Definicia.DruhVykazu = eDruhVykazu.Plan Then
+        If Vykaz?.Definicia.DruhVykazu = eDruhVykazu.Vlastny Then
             BarToggleSwitchItemZaok.Caption = "Povoliť zadanie plánu"
         End If
 
@@ -305,13 +305,13 @@ Public Class uPanelGridUctZavRiadky
                 End If
             End If
 
-            If Me.EditZaokMode And Me.Typ = eUctZavVykaz.Brutto Then
+            If Me.EditZaokMode And Me.Typ = eUctZavVykaz.Súvaha Then
                 If e.Column.FieldName = "BruttoZaok" Or e.Column.FieldName = "KorekciaZaok" Then
                     NastavFarby(e)
                 End If
             End If
 
-            If Me.EditZaokMode And Me.Typ = eUctZavVykaz.Konecny Then
+            If Me.EditZaokMode And Me.Typ = eUctZavVykaz.Výsledovka Then
                 If e.Column.FieldName = "AktStavZaok" Then
                     NastavFarby(e)
                 End If
@@ -319,7 +319,7 @@ Public Class uPanelGridUctZavRiadky
 
             ' Plan columns are marked whenever the report is a plan, whether or not EditZaokMode
             ' is on.
-            If Me.Typ = eUctZavVykaz.Plan Then
+            If Me.Typ = eUctZavVykaz.Vlastný Then
                 If e.Column.FieldName = "Plan" Or e.Column.FieldName = "Suma1" Then
                     NastavFarby(e)
                 End If
@@ -355,19 +355,19 @@ Public Class uPanelGridUctZavRiadky
                 End If
             End If
 
-            If Me.EditZaokMode And Me.Typ = eUctZavVykaz.Brutto Then
+            If Me.EditZaokMode And Me.Typ = eUctZavVykaz.Súvaha Then
                 If e.Column.FieldName = "BruttoZaok" Or e.Column.FieldName = "KorekciaZaok" Then
                     NastavBorder(e)
                 End If
             End If
 
-            If Me.EditZaokMode And Me.Typ = eUctZavVykaz.Konecny Then
+            If Me.EditZaokMode And Me.Typ = eUctZavVykaz.Výsledovka Then
                 If e.Column.FieldName = "AktStavZaok" Then
                     NastavBorder(e)
                 End If
             End If
 
-            If Me.Typ = eUctZavVykaz.Plan Then
+            If Me.Typ = eUctZavVykaz.Vlastný Then
                 If e.Column.FieldName = "Plan" Or e.Column.FieldName = "Suma1" Then
                     NastavBorder(e)
                 End If
@@ -414,10 +414,10 @@ Public Class uPanelGridUctZavRiadky
 
         ' Every Typ other than Brutto and Konecny, including Plan, falls through to the plan
         ' columns.
-        If Typ = eUctZavVykaz.Brutto Then
+        If Typ = eUctZavVykaz.Súvaha Then
             NastavStlpec(Me.StlpecBruttoZaok, zapni)
             NastavStlpec(Me.StlpecKorekciaZaok, zapni)
-        ElseIf Typ = eUctZavVykaz.Konecny Then
+        ElseIf Typ = eUctZavVykaz.Výsledovka Then
             NastavStlpec(Me.StlpecAktStavZaok, zapni)
         Else
             NastavStlpec(Me.StlpecPlan, zapni)
@@ -445,11 +445,11 @@ Public Class uPanelGridUctZavRiadky
     End Sub
 
     Private Sub InitStlpceEditZaok()
-        If Typ = eUctZavVykaz.Brutto Then
+        If Typ = eUctZavVykaz.Súvaha Then
             Me.StlpecKorekciaZaok = Me.GridView.Columns("KorekciaZaok")
             Me.StlpecBruttoZaok = Me.GridView.Columns("BruttoZaok")
 
-        ElseIf Typ = eUctZavVykaz.Konecny Then
+        ElseIf Typ = eUctZavVykaz.Výsledovka Then
             Me.StlpecAktStavZaok = Me.GridView.Columns("AktStavZaok")
         Else
             Me.StlpecPlan = Me.GridView.Columns("Plan")
@@ -461,11 +461,11 @@ Public Class uPanelGridUctZavRiadky
 
         Me.GridControl.BeginUpdate()
 
-        If Typ = eUctZavVykaz.Brutto Then
+        If Typ = eUctZavVykaz.Súvaha Then
             NastavStlpecEdit(Me.StlpecKorekciaZaok, RepositoryCalcEditKorekciaZaok)
             NastavStlpecEdit(Me.StlpecBruttoZaok, RepositoryCalcEditBruttoZaok)
 
-        ElseIf Typ = eUctZavVykaz.Konecny Then
+        ElseIf Typ = eUctZavVykaz.Výsledovka Then
             NastavStlpecEdit(Me.StlpecAktStavZaok, RepositoryCalcEditAktStavZaok)
         Else
             NastavStlpecEdit(Me.StlpecPlan, RepositoryCalcEditPlan)
@@ -504,7 +504,7 @@ Public Class uPanelGridUctZavRiadky
 
     Private Sub ZmenEditPriToggleChecked()
         If Me.BarToggleSwitchItemZaok.Checked = True Then
-            If Me.Vykaz.Definicia.DruhVykazu = eDruhVykazu.Plan Then
+            If Me.Vykaz.Definicia.DruhVykazu = eDruhVykazu.Vlastny Then
                 Me.InitEditPlanSuma()
             End If
             ' The editors for the current Typ are attached before the columns are switched to

@@ -56,7 +56,7 @@ Public Class EditUctZavRiadok
 
         ' Rozvaha and VykazZS lines show the current balance in the Brutto fields; the condition
         ' must match the one in the Shown handler.
-        If (EditObjectRiadok.Definicia.Vykaz = SelneRixData.eUctZavVykaz.Rozvaha) Or (EditObjectRiadok.Definicia.Vykaz = SelneRixData.eUctZavVykaz.VykazZS) Then
+        If (EditObjectRiadok.Definicia.Vykaz = SelneRixData.eUctZavVykaz.CashFlow) Or (EditObjectRiadok.Definicia.Vykaz = SelneRixData.eUctZavVykaz.Výsledovka) Then
             Me.BindXpoTextEdit(Me.BCalcEditBrutto, "AktStav")
             Me.BindXpoTextEdit(Me.BCalcEditBruttoZaok, "AktStavZaok")
         Else
@@ -75,14 +75,14 @@ Public Class EditUctZavRiadok
     Private Sub EditUctZavDetail_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' Prior-year fields stay read-only from the designer unless no previous year exists and
         ' the line is not a summary line.
-        If (SelneRixData.DataSpolfunSelneRix.MinulyRok(Me.EditUnitOfWork) Is Nothing) And (Not EditObjectRiadok.Definicia.SumarnyRiadok) Then
+        If (DataSpolfunSelneRix.MinulyRok(Me.EditUnitOfWork) Is Nothing) And (Not EditObjectRiadok.Definicia.SumarnyRiadok) Then
             Me.BCalcEditMinRok.Properties.ReadOnly = False
             Me.BCalcEditMinRokZaok.Properties.ReadOnly = False
         End If
 
 
         ' Correction and net have no meaning for these statements, so their editors are hidden.
-        If (EditObjectRiadok.Definicia.Vykaz = SelneRixData.eUctZavVykaz.Rozvaha) Or (EditObjectRiadok.Definicia.Vykaz = SelneRixData.eUctZavVykaz.VykazZS) Then
+        If (EditObjectRiadok.Definicia.Vykaz = SelneRixData.eUctZavVykaz.CashFlow) Or (EditObjectRiadok.Definicia.Vykaz = SelneRixData.eUctZavVykaz.Výsledovka) Then
             Me.layBrutto.Text = "Akt.stav"
             layKorekcia.ContentVisible = False
             layNetto.ContentVisible = False
