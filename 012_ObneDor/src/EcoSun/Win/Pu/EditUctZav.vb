@@ -36,16 +36,16 @@ Public Class EditUctZav
     Private Sub InitProperties()
         ' By default, accounting definitions and definitions with no kind are offered. VV and CF
         ' panels narrow this to their own kind only. With no parent panel, neither branch matches.
-        Dim FP As CriteriaOperator = CriteriaOperator.Parse($"{tUctZavDefinicia.PropNames.DruhVykazu}=? or isnull({tUctZavDefinicia.PropNames.DruhVykazu})", eDruhVykazu.Ucto)
+        Dim FP As CriteriaOperator = CriteriaOperator.Parse($"{tUctZavDefinicia.PropNames.DruhVykazu}=? or isnull({tUctZavDefinicia.PropNames.DruhVykazu})", eDruhVykazu.UctZav)
 
         If ParentPanel?.DC_Postfix = "VV" Then
-            EditObjectVykaz.TypVykazu = eUctZavTyp.VlastnyVykaz
+            EditObjectVykaz.TypVykazu = eUctZavTyp.Vlastný
             Text = "Vlastný výkaz"
-            FP = CriteriaOperator.Parse($"{tUctZavDefinicia.PropNames.DruhVykazu}=?", eDruhVykazu.Vlast)
+            FP = CriteriaOperator.Parse($"{tUctZavDefinicia.PropNames.DruhVykazu}=?", eDruhVykazu.Vlastny)
         ElseIf ParentPanel?.DC_Postfix = "CF" Then
-            EditObjectVykaz.TypVykazu = eUctZavTyp.CF
+            EditObjectVykaz.TypVykazu = eUctZavTyp.CashFlow
             Text = "Cash Flow"
-            FP = CriteriaOperator.Parse($"{tUctZavDefinicia.PropNames.DruhVykazu}=?", eDruhVykazu.CF)
+            FP = CriteriaOperator.Parse($"{tUctZavDefinicia.PropNames.DruhVykazu}=?", eDruhVykazu.CashFlow)
         End If
 
         BindXpoTextEdit(BTextEditPopis, "Popis")
@@ -142,13 +142,13 @@ Public Class EditUctZav
             Case eUctZavTyp.Výsledovka
                 BLookUpEditObdOd.Enabled = True
 
-            Case eUctZavTyp.VlastnyVykaz
+            Case eUctZavTyp.Vlastný
                 BImageComboBoxTyp.Enabled = False
                 BLookUpEditObdOd.Enabled = True
                 LayoutControlItem2.ContentVisible = False
                 LayoutControlItem3.ContentVisible = False
                 LayCestanaUlozenieDanPrehladov.ContentVisible = False
-            Case eUctZavTyp.CF
+            Case eUctZavTyp.CashFlow
                 BImageComboBoxTyp.Enabled = False
                 BLookUpEditObdOd.Enabled = True
                 LayoutControlItem2.ContentVisible = False
@@ -179,19 +179,19 @@ Public Class EditUctZav
         ' typed by the user. For example, periods 3 and 6 on an income statement give "Výsledovka
         ' za 3-6/" followed by the year.
         If MaHodnotu(Me.BLookUpEditObdDo.EditValue) Then
-            If EditObjectVykaz.TypVykazu = eUctZavTyp.UctZav Then
+            If EditObjectVykaz.TypVykazu = eUctZavTyp.ÚčtovnáZávierka Then
                 ' For UctZav with no definition chosen, the description is left unchanged. Any
                 ' definition type not listed gets the micro-entity wording.
                 If EditObjectVykaz.Definicia IsNot Nothing Then
-                    If EditObjectVykaz.Definicia.TypVykazu = eUctZavTypDefinicie.UctovnaZavierkaMaleUct Or EditObjectVykaz.Definicia.TypVykazu = eUctZavTypDefinicie.UctovnaZavierkaVelkeUct Then
+                    If EditObjectVykaz.Definicia.TypVykazu = eUctZavTypDefinicie.UctZavierka2014 Or EditObjectVykaz.Definicia.TypVykazu = eUctZavTypDefinicie.UctZavierkaVFPp Then
                         BTextEditPopis.EditValue =
                         String.Format(
                             "Účtovná závierka za {0}/{1}", BLookUpEditObdDo.EditValue, AplikaciaData.ROT.AppRok.Rok)
-                    ElseIf EditObjectVykaz.Definicia.TypVykazu = eUctZavTypDefinicie.UctovnaZavierkaNeziskova Then
+                    ElseIf EditObjectVykaz.Definicia.TypVykazu = eUctZavTypDefinicie.UctZavierka2021NUJ Then
                         BTextEditPopis.EditValue =
                         String.Format(
                             "Účtovná závierka za {0}/{1} neziskovej účtovnej jednotky", BLookUpEditObdDo.EditValue, AplikaciaData.ROT.AppRok.Rok)
-                    ElseIf EditObjectVykaz.Definicia.TypVykazu = eUctZavTypDefinicie.CF Then
+                    ElseIf EditObjectVykaz.Definicia.TypVykazu = eUctZavTypDefinicie.UctZavierka2021CashFlow Then
                         BTextEditPopis.EditValue = String.Format("Cash Flow za {0}/{1}", BLookUpEditObdDo.EditValue, AplikaciaData.ROT.AppRok.Rok)
                     Else
                         BTextEditPopis.EditValue =
@@ -203,7 +203,7 @@ Public Class EditUctZav
                 BTextEditPopis.EditValue = String.Format("Súvaha za {0}/{1}", BLookUpEditObdDo.EditValue, AplikaciaData.ROT.AppRok.Rok)
             ElseIf EditObjectVykaz.TypVykazu = eUctZavTyp.Výsledovka Then
                 BTextEditPopis.EditValue = String.Format("Výsledovka za {0}-{1}/{2}", BLookUpEditObdOd.EditValue, BLookUpEditObdDo.EditValue, AplikaciaData.ROT.AppRok.Rok)
-            ElseIf EditObjectVykaz.TypVykazu = eUctZavTyp.CF Then
+            ElseIf EditObjectVykaz.TypVykazu = eUctZavTyp.CashFlow Then
                 BTextEditPopis.EditValue = String.Format("Cash Flow za {0}-{1}/{2}", BLookUpEditObdOd.EditValue, BLookUpEditObdDo.EditValue, AplikaciaData.ROT.AppRok.Rok)
             Else
                 ' This branch covers VlastnyVykaz and any other type not matched above.
@@ -248,7 +248,7 @@ Public Class EditUctZav
         If napocet Then
             EditObjectVykaz.TrebaNapocet = True
             If EditObjectVykaz.KontrolaUctovnejZavierky Then
-                NapocetUctZav(EditObjectVykaz, False)
+                SpolFunPU.NapocetUctZav(EditObjectVykaz, False)
                 EDP.PanelGrid.RefreshGrid()
             End If
         End If
