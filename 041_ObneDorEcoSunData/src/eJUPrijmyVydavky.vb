@@ -16,6 +16,13 @@ Public Enum eJUprijmyVydavky
     Prijem = 8
     Vydaj = 9
     VyrovnavaciaPolozka = 10
+    ' s14 g012g: 012 TlacakJuPenaznyDennik's kinds of another version (row order 1-5 of its prints; the last also fills the
+    ' transit columns). No kind here has their meaning, so no movement carries them.
+    <Browsable(False)> UvPrevodNaDalsieZucObdobie = 901
+    <Browsable(False)> UvPrijate = 902
+    <Browsable(False)> UvPrevodyUctovLStavu = 903
+    <Browsable(False)> UvPoplatky = 904
+    <Browsable(False)> UvMajetokDoUzZroj = 905
 End Enum
 
 ''' <summary>

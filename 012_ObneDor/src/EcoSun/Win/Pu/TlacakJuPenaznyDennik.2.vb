@@ -30,6 +30,7 @@ Partial Public Class TlacakJuPenaznyDennik
 
         ' Vloz kód inicializace po volání InitializeComponent().
         UnitOfWorkEcoSun = New UnitOfWorkEcoSun(lAplikaciaWinEcoSun.AplikaciaData)
+        UnitOfWorkSelneRix = UnitOfWorkEcoSun ' s14 g012g: the SelneRix half's unit of work is this one
 
         panelPokladne = lParamParEcoSun.Panel
         ' This must run after panelPokladne is assigned, because ObjektRadioVybery is built from

@@ -123,7 +123,7 @@ Partial Public Class TlacakJuPenaznyDennik
     Overrides Sub ChcemPridatVlastne()
         ' Report layouts are assigned only for nodes in the default state. The mapping must match
         ' the one in Tlac for a node to open the same report.
-        If oTlacakTree.TypStav = eTypStav.Default Then
+        If oTlacakTree.TypStav = eTypStav.MaVlastne Then
             Select Case oTlacakTree.ParentIndex
                 Case 5501 ' Penazni dennik 1 c.1
                     ' The date-ordered variants chosen in Tlac have no entry here.

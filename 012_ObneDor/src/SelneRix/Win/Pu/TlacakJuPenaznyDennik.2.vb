@@ -18,8 +18,8 @@ Partial Public Class TlacakJuPenaznyDennik
         Dim zoznamPenaznyDennikDoklady = (From doklad In (New XPQuery(Of Data.tPenaznyDennikDoklad)(UnitOfWorkSelneRix)) Where doklad.AgendaDennik.Oid = pokladnica AndAlso doklad.Datum.Date >= DatumOd.Date AndAlso doklad.Datum.Date <= DatumDo.Date _
             Select New With {doklad.Prijem, doklad.PrijemCM, doklad.Vydaj, doklad.VydajCM, .kodMeny = IIf(doklad.Mena.KodMeny = Nothing, "EUR", CObj(doklad.Mena.KodMeny)),
             doklad.Kurz, doklad.DruhDokladu.Druh, doklad.CisloDokladu, doklad.Datum, doklad.PV,
-             .Text = (From x In doklad.Polozky Order By x.Polozka Select x.Poznamka).FirstOrDefault,
-             .Adresant = (From x In doklad.Polozky Order By x.Polozka Select x.Organizacia.Nazov).FirstOrDefault}).ToList
+             .Text = (From x As Data.tPenaznyDennik In doklad.Polozky Order By x.Polozka Select x.Poznamka).FirstOrDefault,
+             .Adresant = (From x As Data.tPenaznyDennik In doklad.Polozky Order By x.Polozka Select x.Organizacia.Nazov).FirstOrDefault}).ToList
 
         Dim zoznamSelneRixTlacak As List(Of Data.tTlacakPenaznyDennikDoklad) = (From z In zoznamPenaznyDennikDoklady Select New Data.tTlacakPenaznyDennikDoklad(UnitOfWorkSelneRix) With
                                                                               {.Prijem = z.Prijem,

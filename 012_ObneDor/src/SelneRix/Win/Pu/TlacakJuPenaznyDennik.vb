@@ -29,9 +29,9 @@ Partial Public Class TlacakJuPenaznyDennik
         ' A zero Prijem is treated as an expense. That item's VAT allocation goes to the expense
         ' column movement; otherwise it goes to the income column movement.
         If dok.Prijem = 0 Then
-            PohybClenenie = UnitOfWorkSelneRix.FindObject(Of ObneDor.EcoSun.Data.tPohybCleneniePenaznyDennik)(Filtering.CriteriaOperator.Parse("StlpecPohybu = ?", eJUpohyb.VyFerDiSp))
+            PohybClenenie = UnitOfWorkSelneRix.FindObject(Of ObneDor.EcoSun.Data.tPohybCleneniePenaznyDennik)(CriteriaOperator.Parse("StlpecPohybu = ?", eJUpohyb.DPH_25))
         Else
-            PohybClenenie = UnitOfWorkSelneRix.FindObject(Of ObneDor.EcoSun.Data.tPohybCleneniePenaznyDennik)(Filtering.CriteriaOperator.Parse("StlpecPohybu = ?", eJUpohyb.PrFerDiSp))
+            PohybClenenie = UnitOfWorkSelneRix.FindObject(Of ObneDor.EcoSun.Data.tPohybCleneniePenaznyDennik)(CriteriaOperator.Parse("StlpecPohybu = ?", eJUpohyb.DPH_25))
         End If
         For Each pd As tPenaznyDennik In dok.Polozky
             ' Skipping items that already have allocations keeps manual or earlier splits intact.
@@ -123,19 +123,19 @@ Partial Public Class TlacakJuPenaznyDennik
 
                 ' Matching both False and True lists domestic and foreign journals together. The
                 ' selector is hidden for this report.
-                Return DataSpolFun.GetView(Of ObneDor.EcoSun.Data.tAgendaPenaznyDennik)(UnitOfWorkSelneRix, Filtering.CriteriaOperator.Parse("Devizova = ? or Devizova = ?", False, True), Nothing)
+                Return DataSpolFun.GetView(Of ObneDor.EcoSun.Data.tAgendaPenaznyDennik)(UnitOfWorkSelneRix, CriteriaOperator.Parse("Devizova = ? or Devizova = ?", False, True), Nothing)
 
             Case 5601, 5603, 5604, 5605, 5606, 5608, 56011
                 BLayoutControlPokladna.Text = "Pokladňa"
                 BLayoutControlPokladna.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
-                Return DataSpolFun.GetView(Of ObneDor.EcoSun.Data.tAgendaPenaznyDennik)(UnitOfWorkSelneRix, Filtering.CriteriaOperator.Parse("Devizova = ? and Kod = ?", False, eJUagenda.Pokladna), Nothing)
+                Return DataSpolFun.GetView(Of ObneDor.EcoSun.Data.tAgendaPenaznyDennik)(UnitOfWorkSelneRix, CriteriaOperator.Parse("Devizova = ? and Kod = ?", False, eJUagenda.Pokladna), Nothing)
 
             ' These two report types use only foreign-currency cash desks.
             Case 5602, 5607
                 BLayoutControlPokladna.Text = "Pokladňa"
                 BLayoutControlPokladna.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-                Return DataSpolFun.GetView(Of ObneDor.EcoSun.Data.tAgendaPenaznyDennik)(UnitOfWorkSelneRix, Filtering.CriteriaOperator.Parse("Devizova = ? and Kod = ?", True, eJUagenda.Pokladna), Nothing)
+                Return DataSpolFun.GetView(Of ObneDor.EcoSun.Data.tAgendaPenaznyDennik)(UnitOfWorkSelneRix, CriteriaOperator.Parse("Devizova = ? and Kod = ?", True, eJUagenda.Pokladna), Nothing)
 
             Case 5701, 5702
                 BLayoutControlPokladna.Text = "Banka"
@@ -143,26 +143,26 @@ Partial Public Class TlacakJuPenaznyDennik
 
                 ' Bank journals are not filtered by Devizova, so foreign-currency banks are
                 ' included.
-                Return DataSpolFun.GetView(Of ObneDor.EcoSun.Data.tAgendaPenaznyDennik)(UnitOfWorkSelneRix, Filtering.CriteriaOperator.Parse(" Kod = ?", eJUagenda.Banka), Nothing)
+                Return DataSpolFun.GetView(Of ObneDor.EcoSun.Data.tAgendaPenaznyDennik)(UnitOfWorkSelneRix, CriteriaOperator.Parse(" Kod = ?", eJUagenda.Banka), Nothing)
 
             Case 5801, 5802
                 BLayoutControlPokladna.Text = "Iný príjem/výdaj"
                 BLayoutControlPokladna.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
-                Return DataSpolFun.GetView(Of ObneDor.EcoSun.Data.tAgendaPenaznyDennik)(UnitOfWorkSelneRix, Filtering.CriteriaOperator.Parse(" Kod = ?", eJUagenda.IFP), Nothing)
+                Return DataSpolFun.GetView(Of ObneDor.EcoSun.Data.tAgendaPenaznyDennik)(UnitOfWorkSelneRix, CriteriaOperator.Parse(" Kod = ?", eJUagenda.InyPrijem_InyVydaj), Nothing)
 
             Case 5992
                 BLayoutControlPokladna.Text = "Sociálny fond"
                 BLayoutControlPokladna.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 
-                Return DataSpolFun.GetView(Of ObneDor.EcoSun.Data.tAgendaPenaznyDennik)(UnitOfWorkSelneRix, Filtering.CriteriaOperator.Parse(" Kod = ?", eJUagenda.SF), Nothing)
+                Return DataSpolFun.GetView(Of ObneDor.EcoSun.Data.tAgendaPenaznyDennik)(UnitOfWorkSelneRix, CriteriaOperator.Parse(" Kod = ?", eJUagenda.SocialnyFond), Nothing)
 
             Case Else
                 BLayoutControlPokladna.Text = "Základ dane"
                 BLayoutControlPokladna.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 
                 ' Any other report type uses every domestic journal, with the selector hidden.
-                Return DataSpolFun.GetView(Of ObneDor.EcoSun.Data.tAgendaPenaznyDennik)(UnitOfWorkSelneRix, Filtering.CriteriaOperator.Parse("Devizova = ?", False), Nothing)
+                Return DataSpolFun.GetView(Of ObneDor.EcoSun.Data.tAgendaPenaznyDennik)(UnitOfWorkSelneRix, CriteriaOperator.Parse("Devizova = ?", False), Nothing)
         End Select
 
     End Function
