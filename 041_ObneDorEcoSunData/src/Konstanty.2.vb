@@ -1068,6 +1068,13 @@ Public Enum eTypPohybuMajetok
     ' g012f: 012 TlacakPuInventurnySupis's two final-depreciation kinds (another version), which its sums leave out
     OdpisovanieKoncoveUctovanie = 912
     OdpisovanieKoncoveNaklady = 913
+    ' s14 g012g: 012 EditPohybMajetok's movement kinds of another version with no kind here (the form lays itself out for each)
+    <System.ComponentModel.Browsable(False)> OpravaZaradenia = 914
+    <System.ComponentModel.Browsable(False)> DoOdpisovania = 915
+    <System.ComponentModel.Browsable(False)> RozpustenieOhodnoteneho = 916
+    <System.ComponentModel.Browsable(False)> PouzitiaNaUhradu = 917
+    <System.ComponentModel.Browsable(False)> OhodnotenieOprava = 918
+    <System.ComponentModel.Browsable(False)> CenaPozemku = 919
 End Enum
 
 Public Enum eTypVycisleniaSpisu

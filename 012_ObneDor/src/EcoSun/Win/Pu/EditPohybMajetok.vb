@@ -102,7 +102,7 @@ Public Class EditPohybMajetok
     Else
       ' For a useful-life extension, the accounting editor holds the number of months as an
       ' integer. The accounting amount is set to 0 and the tax amount is hidden.
-      If EditObjectPohyb.DruhPohybu?.Typ = eTypPohybuMajetok.PredlzeniePouzivania Then
+      If EditObjectPohyb.DruhPohybu?.Typ = eTypPohybuMajetok.PredlzenieOdpisovania Then
         BindXpoTextEdit(BCalcEditCiastkaUctovna, "PocetMesiacovPredlzeniaUct")
         EditObjectPohyb.CiastkaUctovna = 0
         BCalcEditCiastkaUctovna.SetFormatInteger()
@@ -203,13 +203,13 @@ Public Class EditPohybMajetok
         Case eTypPohybuMajetok.OpravaZaradenia
           NastavLayoutOdpisy(True)
           NastavLayoutUzOdpisovany(True)
-        Case eTypPohybuMajetok.VyradenieCelkove
+        Case eTypPohybuMajetok.Vyradenie
           NastavOdpisNezmeneny()
           ' The depreciation fields were disabled above, but for disposals the in-year accounting
           ' depreciation is enabled again.
           BImageComboBoxEditUctovnyOdpis1rok.Enabled = True
 
-        Case eTypPohybuMajetok.VyradenieCiastkove
+        Case eTypPohybuMajetok.CiastocneVyradenie
           NastavOdpisNezmeneny()
           BImageComboBoxEditUctovnyOdpis1rok.Enabled = True
 
@@ -233,12 +233,12 @@ Public Class EditPohybMajetok
           layCiastka.ContentVisible = False
           layCiastkaUctovna.ContentVisible = False
 
-        Case eTypPohybuMajetok.PredlzeniePouzivania
+        Case eTypPohybuMajetok.PredlzenieOdpisovania
           NastavOdpisNezmeneny()
           NastavLayoutUctovny(False)
           layKorekciaZostavajucichMesiacov.ContentVisible = True
 
-        Case eTypPohybuMajetok.ZmenaOdpisovacejSkupiny
+        Case eTypPohybuMajetok.ZmenaOdpisovejSkupiny
           NastavLayoutUctovny(False)
           NastavLayoutZmenaOdpSkupiny()
 
