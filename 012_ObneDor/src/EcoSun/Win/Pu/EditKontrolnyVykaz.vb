@@ -65,9 +65,9 @@ Public Class EditKontrolnyVykaz
 
 
         ' Item order fixes the mapping from index to state: 0 editing, 1 calculated, 2 sent.
-        Me.BRadioGroupStav.Properties.Items.Item(0).Value = eKontrolnyVykazStav._0Editacia
-        Me.BRadioGroupStav.Properties.Items.Item(1).Value = eKontrolnyVykazStav._1Vypocitane
-        Me.BRadioGroupStav.Properties.Items.Item(2).Value = eKontrolnyVykazStav._2Odoslane
+        Me.BRadioGroupStav.Properties.Items.Item(0).Value = eKontrolnyVykazStav.Riadny
+        Me.BRadioGroupStav.Properties.Items.Item(1).Value = eKontrolnyVykazStav.Opravný
+        Me.BRadioGroupStav.Properties.Items.Item(2).Value = eKontrolnyVykazStav.Dodatočný
 
         Me.BRadioGroupStav.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.EditCollection, "StavDP", True))
 

@@ -21,7 +21,7 @@ Public Class TlacakInventarizaciaParametre
         MyBase.New(lParamParEcoSun, lstruTlacakTree, lAplikaciaWinEcoSun)
         ' Controls must exist before Inicializacia binds them.
         MyClass.InitializeComponent() 'pre istotu
-        TypParametrov = eGroupNastavenieTlace.InventarizaciaUctov
+        TypParametrov = eGroupNastavenieTlace.Nastavenia
         Inicializacia()
     End Sub
 
