@@ -44,7 +44,7 @@ Public Class ExportToXmlDPH_KV
         ' whatever parameters were already set.
         Select Case lKontrolnyVykaz.Definicia.TypVykazu
 
-            Case eTypKontrolnyVykaz.KvDPHFo, eTypKontrolnyVykaz.KvDPHPo
+            Case eTypKontrolnyVykaz.KontrolnyVyk2023v2, eTypKontrolnyVykaz.KontrolnyVyk2023v3
 
                 ' For a calendar year the application year picks the template. For a non-calendar
                 ' year the report's own start date decides, because the application year alone
@@ -67,17 +67,17 @@ Public Class ExportToXmlDPH_KV
                 ' and .xsd extensions.
                 InicializujParametre("DPHDP", Me.tempUserDirectory, lNazovXsd & ".xml", lNazovXsd & ".xsd", lNazovXsd & ".xml", lNazovXsd & ".xsd", lAke, lNeprepisuj)
 
-            Case eTypKontrolnyVykaz.KvDPHFoOpr
+            Case eTypKontrolnyVykaz.KontrolnyVyk2023
 
                 lNazovXsd = "DPHKontrolnyVykaz2023"
                 InicializujParametre("DPHDP", Me.tempUserDirectory, lNazovXsd & ".xml", lNazovXsd & ".xsd", lNazovXsd & ".xml", lNazovXsd & ".xsd", lAke, lNeprepisuj)
 
-            Case eTypKontrolnyVykaz.KvDPHFoNew, eTypKontrolnyVykaz.KvDPHPoNew
+            Case eTypKontrolnyVykaz.KontrolnyVyk2016, eTypKontrolnyVykaz.KontrolnyVyk2016v3
                 lNazovXsd = "DPHKontrolnyVykaz2016"
                 InicializujParametre("DPHDP", Me.tempUserDirectory, lNazovXsd & ".xml", lNazovXsd & ".xsd", lNazovXsd & ".xml", lNazovXsd & ".xsd", lAke, lNeprepisuj)
 
 
-            Case eTypKontrolnyVykaz.KvDPHPoNove
+            Case eTypKontrolnyVykaz.KontrolnyVyk2014
                 lNazovXsd = "DPHKontrolnyVykaz2016"
                 InicializujParametre("DPHDP", Me.tempUserDirectory, lNazovXsd & ".xml", lNazovXsd & ".xsd", lNazovXsd & ".xml", lNazovXsd & ".xsd", lAke, lNeprepisuj)
 
@@ -676,7 +676,7 @@ Public Class ExportToXmlDPH_KV
         ' KOpr is added only to corrective statements of the OpravnaQ kind that carry a correction
         ' code. The code is written trimmed. The pocetFA parameter shadows the field, so the
         ' element index always comes from the caller.
-        If riadok.KontrolnyVykaz.StavDP = eKontrolnyVykazStav.OpravnaQ Then
+        If riadok.KontrolnyVykaz.StavDP = eKontrolnyVykazStav.Dodatočný Then
             If Not riadok.Oprava.IsEmpty Then
                 lXml.SetElementValueByIndexAndAttribute(tag, pocetFA, "KOpr", riadok.Oprava.Trim)
             End If
@@ -836,11 +836,11 @@ Public Class ExportToXmlDPH_KV
         ' Regular filing writes "R", OpravnaN writes "O" and OpravnaQ writes "D". Any other state
         ' writes no Druh element.
         Select Case lKontrolnyVykaz.StavDP
-            Case eKontrolnyVykazStav.Riadna
+            Case eKontrolnyVykazStav.Riadny
                 PridajVystupRiadok(Vystup, "Druh", "R", 1)
-            Case eKontrolnyVykazStav.OpravnaN
+            Case eKontrolnyVykazStav.Opravný
                 PridajVystupRiadok(Vystup, "Druh", "O", 1)
-            Case eKontrolnyVykazStav.OpravnaQ
+            Case eKontrolnyVykazStav.Dodatočný
                 PridajVystupRiadok(Vystup, "Druh", "D", 1)
 
         End Select
@@ -957,7 +957,7 @@ Public Class ExportToXmlDPH_KV
         For Each detailDph In lList
             lCisloRiadok += 1
             AplikaciaWin.AktualizujProgress($"({lCisloRiadok}/{lList.Count})  Doklad {detailDph.CisloKV & ""}", String.Empty, String.Empty, lCisloRiadok, False, False)
-            If detailDph.KontrolnyVykaz.StavDP = eKontrolnyVykazStav.OpravnaQ Then
+            If detailDph.KontrolnyVykaz.StavDP = eKontrolnyVykazStav.Dodatočný Then
                 If Not detailDph.Oprava.IsEmpty Then
                     If detailDph.ICDPH Is Nothing Then
                         ' S is always present in this text form, and a negative Percento gives
@@ -1011,7 +1011,7 @@ Public Class ExportToXmlDPH_KV
             Dim lColnySadzobnikTag As String = If(detailDph.ColnySadzobnikKod IsNot Nothing, " TK=""" & detailDph.ColnySadzobnikKod & """", String.Empty)
 
             Dim lTdTag As String = ""
-            If detailDph.KontrolnyVykaz.StavDP = eKontrolnyVykazStav.OpravnaQ Then
+            If detailDph.KontrolnyVykaz.StavDP = eKontrolnyVykazStav.Dodatočný Then
                 If Not detailDph.Oprava.IsEmpty Then
                     If detailDph.ICDPH Is Nothing Then
                         Vystup.WriteLine("" & "<A2 Den=""" & detailDph.DatumVykaz.ToString("yyyy-MM-dd") & """ " & "F=""" & ZnakyDoXML(detailDph.CisloPreXML.ChrTran(" ", "")) & """ " & "Z=""" & detailDph.ZakladVykaz.ToString("0.00") & """ " & "Odb=""" & """ " & "KOpr=""" & detailDph.Oprava.Trim & """" & lMJTag & lMnozstvoTag & lColnySadzobnikTag & lTdTag & " /> ")
@@ -1049,7 +1049,7 @@ Public Class ExportToXmlDPH_KV
 
             lCisloRiadok += 1
             AplikaciaWin.AktualizujProgress($"Doklad {lCisloRiadok}/{lList.Count}", String.Empty, String.Empty, lCisloRiadok, False, False)
-            If detailDph.KontrolnyVykaz.StavDP = eKontrolnyVykazStav.OpravnaQ Then
+            If detailDph.KontrolnyVykaz.StavDP = eKontrolnyVykazStav.Dodatočný Then
                 If Not detailDph.Oprava.IsEmpty Then
                     If detailDph.ICDPH Is Nothing Then
                         ' The space after "Den=" is allowed by XML, so the attribute is read the
@@ -1090,7 +1090,7 @@ Public Class ExportToXmlDPH_KV
 
             AplikaciaWin.AktualizujProgress($"Doklad {lCisloRiadok}/{lList.Count} VS {detailDph.CisloKV & ""}", String.Empty, String.Empty, lCisloRiadok, False, False)
 
-            If detailDph.KontrolnyVykaz.StavDP = eKontrolnyVykazStav.OpravnaQ Then
+            If detailDph.KontrolnyVykaz.StavDP = eKontrolnyVykazStav.Dodatočný Then
                 If Not detailDph.Oprava.IsEmpty Then
                     If detailDph.ICDPH Is Nothing Then
                         Vystup.WriteLine("" & "<B2 Den= """ & detailDph.DatumVykaz.ToString("yyyy-MM-dd") & """ S=""" & (If(detailDph.Percento >= 0, detailDph.Percento.ToString("0"), "")) & """ F=""" & ZnakyDoXML(detailDph.CisloPreXML.ChrTran(" ", "")) & """ Z=""" & detailDph.ZakladVykaz.ToString("0.00") & """ D=""" & detailDph.Dph.ToString("0.00") & """ O=""" & detailDph.DphVykazKV.ToString("0.00") & """ Dod=""" & """ KOpr=""" & detailDph.Oprava.Trim & """ />")
@@ -1130,7 +1130,7 @@ Public Class ExportToXmlDPH_KV
 
         Dim lList = itemRiadok.RiadkyXml.OrderBy(Function(x) x.CisloDokladu).ToList
         If lList.Count > 0 Then
-            If lList(0).KontrolnyVykaz.StavDP = eKontrolnyVykazStav.OpravnaQ Then
+            If lList(0).KontrolnyVykaz.StavDP = eKontrolnyVykazStav.Dodatočný Then
                 If Not lList(0).Oprava.IsEmpty Then
                     Vystup.WriteLine("" & "<B31 Z=""" & lList(0).ZakladVykaz.ToString("0.00") & """ " & "D=""" & lList(0).Dph.ToString("0.00") & """ " & "O=""" & lList(0).DphVykazKV.ToString("0.00") & """ " & "KOpr=""" & lList(0).Oprava.Trim & """ />")
                 Else
@@ -1174,7 +1174,7 @@ Public Class ExportToXmlDPH_KV
 
             pocetFA += 1
 
-            If lList(0).KontrolnyVykaz.StavDP = eKontrolnyVykazStav.OpravnaQ Then
+            If lList(0).KontrolnyVykaz.StavDP = eKontrolnyVykazStav.Dodatočný Then
                 If Not lList(0).Oprava.IsEmpty Then
                     If detailDph.ICDPH Is Nothing Then
                         Vystup.WriteLine("" & "<B32 " & "Z=""" & detailDph.ZakladVykaz.ToString("0.00") & """ " & "D=""" & detailDph.Dph.ToString("0.00") & """ " & "O=""" & detailDph.DphVykazKV.ToString("0.00") & """ " & "Dod=""" & """ " & "KOpr=""" & detailDph.Oprava.Trim & """ />")
@@ -1271,7 +1271,7 @@ Public Class ExportToXmlDPH_KV
 
             ' In this path, numbers of 30 or more characters keep their first 30 characters.
             Dim lCisloPovodnejFA As String = DajASkontrolujCisloPovodnejFA(detailDph, "C1")
-            If detailDph.KontrolnyVykaz.StavDP = eKontrolnyVykazStav.OpravnaQ Then
+            If detailDph.KontrolnyVykaz.StavDP = eKontrolnyVykazStav.Dodatočný Then
                 If Not detailDph.Oprava.IsEmpty Then
                     If detailDph.ICDPH Is Nothing Then
                         Vystup.WriteLine("<C1 FP=""" & If(lCisloPovodnejFA.Length < 30, lCisloPovodnejFA, lCisloPovodnejFA.Substring(0, 30)) & """ ZR=""" & detailDph.ZakladVykaz.ToString("0.00") & lMenaTag & " ONP="""" Odb=""" &
@@ -1353,7 +1353,7 @@ Public Class ExportToXmlDPH_KV
 
             Dim lCisloPovodnejFA As String = DajASkontrolujCisloPovodnejFA(detailDph, "C2")
 
-            If detailDph.KontrolnyVykaz.StavDP = eKontrolnyVykazStav.OpravnaQ Then
+            If detailDph.KontrolnyVykaz.StavDP = eKontrolnyVykazStav.Dodatočný Then
                 If Not detailDph.Oprava.IsEmpty Then
                     If detailDph.ICDPH Is Nothing Then
                         Vystup.WriteLine("<C2 FP=""" & (If(lCisloPovodnejFA.Length < 30, lCisloPovodnejFA, lCisloPovodnejFA.Substring(0, 30))) & """ ZR=""" &
@@ -1396,7 +1396,7 @@ Public Class ExportToXmlDPH_KV
         Dim lList = itemRiadok.RiadkyXml.OrderBy(Function(x) x.CisloDokladu).ToList
 
         If lList.Count > 0 Then
-            If lList(0).KontrolnyVykaz.StavDP = eKontrolnyVykazStav.OpravnaQ Then
+            If lList(0).KontrolnyVykaz.StavDP = eKontrolnyVykazStav.Dodatočný Then
                 If Not lList(0).Oprava.IsEmpty Then
                     ' SumaObratov is written with no decimals here, so 1234.4 becomes "1234".
                     Vystup.WriteLine("<D1 " & "Z=""" & lList(0).SumaZaklad.ToString("0.00") & """ " & "D=""" & lList(0).SumaDph.ToString("0.00") & """ " & "SumaObratov=""" & lList(0).SumaObratov.ToString("0") & """ " & "ZZn=""" & lList(0).SumaZakladZnizena.ToString("0.00") & """ " & "DZn=""" & lList(0).SumaDphZnizena.ToString("0.00") & """ " & "KOpr=""" & lList(0).Oprava.Trim & """ />")
@@ -1426,7 +1426,7 @@ Public Class ExportToXmlDPH_KV
         Dim lList = itemRiadok.RiadkyXml.OrderBy(Function(x) x.CisloDokladu).ToList
 
         If lList.Count > 0 Then
-            If lList(0).KontrolnyVykaz.StavDP = eKontrolnyVykazStav.OpravnaQ Then
+            If lList(0).KontrolnyVykaz.StavDP = eKontrolnyVykazStav.Dodatočný Then
                 If Not lList(0).Oprava.IsEmpty Then
                     Vystup.WriteLine("<D2 " & "Z=""" & lList(0).SumaZaklad.ToString("0.00") & """ " & "D=""" & lList(0).SumaDph.ToString("0.00") & """ " & "ZZn=""" & lList(0).SumaZakladZnizena.ToString("0.00") &
                                  """ " & "DZn=""" & lList(0).SumaDphZnizena.ToString("0.00") & """ " & "KOpr=""" & lList(0).Oprava.Trim & """ />")
@@ -1510,11 +1510,11 @@ Public Class ExportToXmlDPH_KV
         lXml.SetElementValueByParentIndex("Identifikacia", 0, "IcDphPlatitela", lICDPH_Vlastneho_subjektu)
 
         Select Case lKontrolnyVykaz.StavDP
-            Case eKontrolnyVykazStav.Riadna
+            Case eKontrolnyVykazStav.Riadny
                 lXml.SetElementValueByParentIndex("Identifikacia", 0, "Druh", "R")
-            Case eKontrolnyVykazStav.OpravnaN
+            Case eKontrolnyVykazStav.Opravný
                 lXml.SetElementValueByParentIndex("Identifikacia", 0, "Druh", "O")
-            Case eKontrolnyVykazStav.OpravnaQ
+            Case eKontrolnyVykazStav.Dodatočný
                 lXml.SetElementValueByParentIndex("Identifikacia", 0, "Druh", "D")
         End Select
 

@@ -29,8 +29,8 @@ Public Class __TlacakXmlPuPokladna
 
         ' Initialize Components
         InitializeComponent()
-        TypTlacenia = eTypTlaceniaTlacak.PanelTOOLBARListGrid
-        tempDirectory = AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.Edit)
+        TypTlacenia = eTypTlaceniaTlacak.Report
+        tempDirectory = AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.Edit, EnumDefDir.Predvoleny)
     End Sub
 
     Public Overrides Sub PripravParametreReportu(ByVal odkial As ObneDor.EcoSun.Win.eGroupNastavenieTlace, ByVal lcotlacim As eTypTlace)
@@ -47,7 +47,7 @@ Public Class __TlacakXmlPuPokladna
 
                 If JeToMojPanel() Then
 
-                    OdkialTlacim = eGroupNastavenieTlace.Neurcene
+                    OdkialTlacim = eGroupNastavenieTlace.Nedefinovane
 
                 Else
                     PripravMainKolekciu(odkial)
@@ -104,7 +104,7 @@ Public Class __TlacakXmlPuPokladna
         Else
             ' When nothing is picked, PripravMainKolekciu leaves MainCollection as it was.
             ' Validator is what makes sure a record was chosen before this point.
-            PripravMainKolekciu(eGroupNastavenieTlace.Neurcene)
+            PripravMainKolekciu(eGroupNastavenieTlace.Nedefinovane)
             ExportToXML.SetSourceObject(MainCollection)
         End If
 
@@ -133,7 +133,7 @@ Public Class __TlacakXmlPuPokladna
         If JeToMojPanel() Then
             ExportToXML.SetSourceObject(oTlacakParametreEcoSun.Panel)
         Else
-            PripravMainKolekciu(eGroupNastavenieTlace.Neurcene)
+            PripravMainKolekciu(eGroupNastavenieTlace.Nedefinovane)
             ExportToXML.SetSourceObject(MainCollection)
         End If
 
