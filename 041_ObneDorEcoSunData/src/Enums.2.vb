@@ -714,6 +714,10 @@ Public Enum eDruhVykazu
     <Description("Účtovná závierka")> UctZav = 0
     <Description("Cash flow")> CashFlow = 1
     <Description("Vlastný výkaz")> Vlastny = 9
+    ' s14 g012g: 012 EditUctZavDefiniciaRiadok's lease-statement kinds of another version; no definition here has them
+    <Browsable(False)> NajomZmluvaNormal = 901
+    <Browsable(False)> NajomZmluvaFinZmena = 902
+    <Browsable(False)> NajomZmluvaZavS = 903
 End Enum
 
 Public Enum eMELVAVELTypLicApp

@@ -392,6 +392,9 @@ Public Enum eUctZavVykaz
     Výsledovka
     Vlastný = 3
     CashFlow = 4
+    ' s14 g012g: 012 EditUctZavDefiniciaRiadok's lease-statement kinds of another version; no definition here has them
+    <System.ComponentModel.Browsable(False)> ZmenyFinancnehoUctuNajomZavazok = 901
+    <System.ComponentModel.Browsable(False)> N = 902
 End Enum
 
 Public Enum eUctZavStrana
@@ -502,6 +505,9 @@ Public Enum eUctZavZaradenie
     Vlastný = 10
     ' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
     Nezaradene = 11
+    ' s14 g012g: 012 EditUctZavDefiniciaRiadok's lease-statement kinds of another version; no definition here has them
+    <System.ComponentModel.Browsable(False)> NajomZavazkaStav = 901
+    <System.ComponentModel.Browsable(False)> NajomZavazkaCinSposIna = 902
 End Enum
 
 Public Enum eUctZavStlpec
