@@ -397,6 +397,9 @@ Public Enum eUctZavVykaz
     Výsledovka
     Vlastný = 3
     CashFlow = 4
+    ' s14 g012g: 012 EditUctZavDefiniciaRiadok's lease-statement kinds of another version; no definition here has them
+    <System.ComponentModel.Browsable(False)> ZmenyFinancnehoUctuNajomZavazok = 901
+    <System.ComponentModel.Browsable(False)> N = 902
 End Enum
 
 Public Enum eUctZavStrana
@@ -507,6 +510,9 @@ Public Enum eUctZavZaradenie
     Vlastný = 10
     ' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
     Nezaradene = 11
+    ' s14 g012g: 012 EditUctZavDefiniciaRiadok's lease-statement kinds of another version; no definition here has them
+    <System.ComponentModel.Browsable(False)> NajomZavazkaStav = 901
+    <System.ComponentModel.Browsable(False)> NajomZavazkaCinSposIna = 902
 End Enum
 
 Public Enum eUctZavStlpec
@@ -1073,6 +1079,13 @@ Public Enum eTypPohybuMajetok
     ' g012f: 012 TlacakPuInventurnySupis's two final-depreciation kinds (another version), which its sums leave out
     OdpisovanieKoncoveUctovanie = 912
     OdpisovanieKoncoveNaklady = 913
+    ' s14 g012g: 012 EditPohybMajetok's movement kinds of another version with no kind here (the form lays itself out for each)
+    <System.ComponentModel.Browsable(False)> OpravaZaradenia = 914
+    <System.ComponentModel.Browsable(False)> DoOdpisovania = 915
+    <System.ComponentModel.Browsable(False)> RozpustenieOhodnoteneho = 916
+    <System.ComponentModel.Browsable(False)> PouzitiaNaUhradu = 917
+    <System.ComponentModel.Browsable(False)> OhodnotenieOprava = 918
+    <System.ComponentModel.Browsable(False)> CenaPozemku = 919
 End Enum
 
 Public Enum eTypVycisleniaSpisu
