@@ -40,9 +40,9 @@ Public Class GridKatalogMJV
             ' The child panels bind to UPanelGridKarta, so it must be initialised as parent before
             ' them.
             UPanelGridMJprijem.InitAsChildPanel(Me.UPanelGridKarta, "PrijmoveMJ", GetType(EditMJPV), Me.AplikaciaWin, False, False)
-            Me.UPanelGridMJprijem.UplatnitMJ = eUplatnitMJ.VsetkyOstatneMJ
+            Me.UPanelGridMJprijem.UplatnitMJ = eUplatnitMJ.Príjem
             UPanelGridMJVydaj.InitAsChildPanel(Me.UPanelGridKarta, "VydajoveMJ", GetType(EditMJPV), Me.AplikaciaWin, False, False)
-            Me.UPanelGridMJVydaj.UplatnitMJ = eUplatnitMJ.MojeVydajoveMJ
+            Me.UPanelGridMJVydaj.UplatnitMJ = eUplatnitMJ.Výdaj
 
         End If
     End Sub

@@ -260,7 +260,7 @@ Partial Public Class KopirovanieKarietNaSklady
             Next
             ' Runs once per row, after all warehouses. The catalogue is loaded again in UowKopiruj
             ' so that the variant repair and the commit use the same session.
-            If katalog.AplikaciaDataEcoSun.DajViditelnost("FenrevelModulyVarianty") AndAlso katalog.VariantTyp = tKatalog.eVariantTyp.Hlavny Then
+            If katalog.AplikaciaDataEcoSun.DajViditelnost("FenrevelModulyVarianty") AndAlso katalog.VariantTyp = tKatalog.eVariantTyp.Sumarny Then
                 Dim katalogVarianty As tKatalog = UowKopiruj.FindObjectByOid(Of tKatalog)(katalog.Oid, False)
                 Dim oprava As OpravaVarianty = New OpravaVarianty(katalogVarianty.AplikaciaDataEcoSun)
                 oprava.SpustKatalog(katalogVarianty)
