@@ -301,7 +301,8 @@ namespace DevExpress.Data.Filtering
                 case K.Param:
                     pos++;
                     if (!string.IsNullOrEmpty(t.Text)) return new OperandParameter(t.Text);
-                    if (parIndex >= pars.Length) throw new CriteriaParserException("Too few parameters for criteria");
+                    // A "?" past the parameters given is a value placeholder (null), as DevExpress parses it.
+                    if (parIndex >= pars.Length) return new OperandValue(null);
                     var pv = pars[parIndex++];
                     return pv as CriteriaOperator ?? new OperandValue(pv);
                 case K.Prop: pos++; return new OperandProperty(t.Text);
