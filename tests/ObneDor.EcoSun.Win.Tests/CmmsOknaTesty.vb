@@ -16,9 +16,16 @@ Public Class CmmsOknaTesty
     Public Sub Zariadenie_PoruchaNahlasenaAUzavreta_UlozisaDoDatabazy()
         Using s As New EcoSunStart()
             Dim otvorene As New List(Of String)
-            Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
+            Dim pravidla As New List(Of String)
+            Using zaciatok = KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick()), sledovac = ZachytPravidla(pravidla)
                 s.Spusti(
                     Sub(okno)
+                        ' The company, whose equipment a new piece is (EditCmmsZariadenie fills it in).
+                        Using uow As New UnitOfWorkEcoSun(s.AppData)
+                            Dim firma As New tOrganizacia(uow) With {.Nazov = "Vlastná firma s.r.o.", .ICO = "31333532"}
+                            uow.CommitChanges()
+                            s.AppData.Nastavenia.Global.VlastnaOrganizacia = s.AppData.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
+                        End Using
                         s.AppData.SpolocneAppData.Moduly.Cmms = True
                         okno.PripravOknaNaMenu()
                         ' The equipment.
@@ -48,6 +55,7 @@ Public Class CmmsOknaTesty
                             End Sub)
                     End Sub)
             End Using
+            Assert.Empty(pravidla)
             Assert.Equal({"EditCmmsZariadenie", "EditPoziadavka", "EditPoziadavka"}, otvorene)
             Using uow As New UnitOfWorkEcoSun(s.AppData)
                 Dim zariadenie = New XPCollection(Of tZariadenie)(uow).FirstOrDefault(Function(o) o.EvidencneCislo = "KOT-01")
@@ -84,6 +92,25 @@ Public Class CmmsOknaTesty
             Cakaj(Function() If(otvoreny AndAlso Not Application.OpenForms.OfType(Of T)().Any(Function(x) x.Visible), "zatvorene", Nothing))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' While it runs, each list of broken rules the program shows (frmDialogList) is read into pravidla (kind: text)
+    ''' and closed, as the user closes it.
+    ''' </summary>
+    Friend Shared Function ZachytPravidla(pravidla As List(Of String)) As Timer
+        Dim sledovac As New Timer With {.Interval = 300}
+        AddHandler sledovac.Tick,
+            Sub()
+                Dim f = Application.OpenForms.OfType(Of frmDialogList)().FirstOrDefault(Function(x) x.Visible)
+                If f Is Nothing Then Return
+                For Each r As Object In CType(f.GridControl.DataSource, IEnumerable)
+                    pravidla.Add(r.Typ.ToString() & ": " & r.Text)
+                Next
+                f.Close()
+            End Sub
+        sledovac.Start()
+        Return sledovac
+    End Function
 
     Private Shared Function Vsetky(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Vsetky(x)))

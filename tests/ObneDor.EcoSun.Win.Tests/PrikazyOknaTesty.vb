@@ -19,7 +19,8 @@ Public Class PrikazyOknaTesty
         Using s As New EcoSunStart()
             Dim hb = Path.Combine(s.Adresar, "HB")
             Dim otvorene As New List(Of String)
-            Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
+            Dim pravidla As New List(Of String)
+            Using zaciatok = KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick()), sledovac = CmmsOknaTesty.ZachytPravidla(pravidla)
                 s.Spusti(
                     Sub(okno)
                         Dim ucty As Guid() = Nothing
@@ -62,6 +63,7 @@ Public Class PrikazyOknaTesty
                         End Using
                     End Sub)
             End Using
+            Assert.Empty(pravidla)
             Assert.Equal({"EditPrikaz", "EditPrikazPol", "EditPrikazPol"}, otvorene)
             Dim subory = Directory.GetFiles(hb)
             Dim xml = XDocument.Load(Assert.Single(subory))

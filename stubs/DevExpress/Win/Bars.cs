@@ -72,6 +72,8 @@ namespace DevExpress.XtraBars
         public AppearanceObject Hovered => Get("Hovered");
         public AppearanceObject Pressed => Get("Pressed");
         public AppearanceObject Disabled => Get("Disabled");
+        // A bar item's state appearances are AppearanceObjectEx (designers cast them for FontSizeDelta).
+        protected override AppearanceObject Create(string name) => new AppearanceObjectEx { Name = name };
     }
     /// <summary>A command of a bar or menu.</summary>
     public partial class BarItem : Component

@@ -128,7 +128,8 @@ namespace DevExpress.Utils
     public partial class BaseAppearanceCollection
     {
         readonly Dictionary<string, AppearanceObject> items = new Dictionary<string, AppearanceObject>();
-        protected AppearanceObject Get(string name) { if (!items.TryGetValue(name, out var a)) items[name] = a = new AppearanceObject(name); return a; }
+        protected AppearanceObject Get(string name) { if (!items.TryGetValue(name, out var a)) items[name] = a = Create(name); return a; }
+        protected virtual AppearanceObject Create(string name) => new AppearanceObject(name);
         public AppearanceObject this[string name] => Get(name);
         public void Reset() { foreach (var a in items.Values) a.Reset(); }
         public void Assign(BaseAppearanceCollection o) { foreach (var kv in o.items) Get(kv.Key).Assign(kv.Value); }
