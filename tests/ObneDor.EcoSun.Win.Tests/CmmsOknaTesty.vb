@@ -105,6 +105,7 @@ Public Class CmmsOknaTesty
                 If f Is Nothing Then Return
                 For Each r As Object In CType(f.GridControl.DataSource, IEnumerable)
                     pravidla.Add(r.Typ.ToString() & ": " & r.Text)
+                    Console.WriteLine("Porušené pravidlo: " & pravidla.Last())
                 Next
                 f.Close()
             End Sub

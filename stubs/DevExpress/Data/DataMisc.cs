@@ -13,7 +13,8 @@ namespace System.ComponentModel
         /// <summary>Whether display names are looked up in the resources at all (else the default text is used).</summary>
         public static bool UseResourceManager { get; set; } = true;
         public string ResourceFile => resourceFile;
-        public string ResourceName => resourceName;
+        // Not given (041 tZmluvaBase: DXDisplayName(GetType(tZmluvaBase), "EcoSunDataRes", , "Číslo")): no key, found in no resources.
+        public string ResourceName => resourceName ?? "";
         public DXDisplayNameAttribute(Type resourceFinder, string resourceName) : this(resourceFinder, null, resourceName, resourceName) { }
         public DXDisplayNameAttribute(Type resourceFinder, string resourceFile, string resourceName) : this(resourceFinder, resourceFile, resourceName, resourceName) { }
         public DXDisplayNameAttribute(Type resourceFinder, string resourceFile, string resourceName = null, string defaultDisplayName = null) : base(defaultDisplayName)

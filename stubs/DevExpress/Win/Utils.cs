@@ -144,8 +144,9 @@ namespace DevExpress.Utils
         public string GetDisplayText(object val)
         {
             if (val == null || val is DBNull) return "";
+            // A format that cannot be applied (036 bCalcEdit's "{#,##0:#,##0.00 \kg}") shows the plain value, as DevExpress does.
             if (!string.IsNullOrEmpty(FormatString) && val is IFormattable f)
-                return FormatString.Contains("{") ? string.Format(FormatString, val) : f.ToString(FormatString, Format);
+                try { return FormatString.Contains("{") ? string.Format(FormatString, val) : f.ToString(FormatString, Format); } catch (FormatException) { }
             return Convert.ToString(val);
         }
         public void Assign(FormatInfo o) { if (o == null) return; FormatType = o.FormatType; FormatString = o.FormatString; Format = o.Format; }
