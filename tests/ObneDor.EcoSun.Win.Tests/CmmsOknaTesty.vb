@@ -28,6 +28,7 @@ Public Class CmmsOknaTesty
                         End Using
                         s.AppData.SpolocneAppData.Moduly.Cmms = True
                         okno.PripravOknaNaMenu()
+                        Krok("start")
                         ' The equipment.
                         Dim grid = Otvor(okno, "BarCmmsAgendyZariadenia", "GridCmmsZariadenie")
                         Dim panel = Vsetky(grid).OfType(Of uPanelGridZariadenieCMMS)().First()
@@ -36,6 +37,7 @@ Public Class CmmsOknaTesty
                                 CrmOknaTesty.Zadaj(f, "BTextEditEvidencneCislo", "KOT-01")
                                 CrmOknaTesty.Zadaj(f, "BTextEditNazov", "Kotol K1")
                             End Sub)
+                        Krok("zariadenie")
                         ' The fault, reported on the equipment's tab.
                         Dim karty = Vsetky(grid).OfType(Of bXtraTabControl)().First()
                         karty.SelectedTabPage = karty.TabPages.Cast(Of DevExpress.XtraTab.XtraTabPage)().First(Function(p) p.Name = "BXtraTabPagePoruchy")
@@ -45,6 +47,7 @@ Public Class CmmsOknaTesty
                                 CrmOknaTesty.Zadaj(f, "BImageComboBoxEditZadanie", eTypHlasenia.Porucha)
                                 CrmOknaTesty.Zadaj(f, "BMemoEditPopis", "Netesní ventil")
                             End Sub)
+                        Krok("porucha")
                         ' The fault closed from the faults' list.
                         Dim gridPoruchy = Otvor(okno, "BarCmmsAgendyPoruchyPoziadavky", "GridPoruchy")
                         Dim poruchy = Vsetky(gridPoruchy).OfType(Of uPanelGridPoruchy)().First()
@@ -53,6 +56,7 @@ Public Class CmmsOknaTesty
                                 CrmOknaTesty.Zadaj(f, "BCheckEditDokoncene", True)
                                 CrmOknaTesty.Zadaj(f, "BMemoEditPopisDokonc", "Vymenené tesnenie")
                             End Sub)
+                        Krok("uzavreta")
                     End Sub)
             End Using
             Assert.Empty(pravidla)
@@ -112,6 +116,11 @@ Public Class CmmsOknaTesty
         sledovac.Start()
         Return sledovac
     End Function
+
+    ''' <summary>Prints the step reached and the windows open (the run's log shows where a run stopped).</summary>
+    Friend Shared Sub Krok(krok As String)
+        Console.WriteLine("Krok " & krok & ": " & String.Join(", ", Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Visible).Select(Function(x) x.GetType.Name)))
+    End Sub
 
     Private Shared Function Vsetky(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Vsetky(x)))

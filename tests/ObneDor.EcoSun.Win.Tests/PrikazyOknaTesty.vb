@@ -51,11 +51,13 @@ Public Class PrikazyOknaTesty
                         Using KedSaOtvori(Of EditPrikaz)(
                             Sub(f)
                                 otvorene.Add(f.GetType.Name)
-                                CrmOknaTesty.Zadaj(f, "BLookUpEditXpcBankUcet", f.EditUnitOfWork.GetObjectByKey(Of tBankovyUcet)(ucty(0)))
+                                VyberUcet(f, ucty(0))
                                 Dim polozky = Vsetky(f).OfType(Of uPanelGridPrikazPol)().First()
                                 Polozka(f, polozky, otvorene, ucty(1), 120.5D, "2024001", "Faktúra 2024001")
                                 Polozka(f, polozky, otvorene, ucty(2), 80D, "2024002", "Faktúra 2024002")
+                                CmmsOknaTesty.Krok("polozky")
                                 Prvok(Of Button)(f, "BSimpleButtonGenerujXML").PerformClick()
+                                CmmsOknaTesty.Krok("xml " & String.Join(" | ", s.Hlasky))
                                 f.BarButtonItemUlozZavri.PerformClick()
                             End Sub)
                             prazdny.PerformClick()
@@ -88,10 +90,14 @@ Public Class PrikazyOknaTesty
         Using KedSaOtvori(Of EditPrikazPol)(
             Sub(f)
                 otvorene.Add(f.GetType.Name)
-                CrmOknaTesty.Zadaj(f, "BLookUpEditXpcBankUcet", f.EditUnitOfWork.GetObjectByKey(Of tBankovyUcet)(ucet))
-                CrmOknaTesty.Zadaj(f, "BLookUpEditXnoMena", New XPCollection(Of tMena)(f.EditUnitOfWork).First(Function(m) m.KodMeny = "EUR"))
+                VyberUcet(f, ucet)
+                Dim eur = New XPCollection(Of tMena)(f.EditUnitOfWork).First(Function(m) m.KodMeny = "EUR")
+                CrmOknaTesty.Zadaj(f, "BLookUpEditXnoMena", eur)
+                ' The stand-in's lookups do not write their row back through the binding yet (g014crm2 mends it): the item takes the currency picked.
+                If DirectCast(f.EditObject, tPrikazPolozka).Mena Is Nothing Then DirectCast(f.EditObject, tPrikazPolozka).Mena = eur
                 CrmOknaTesty.Zadaj(f, "BCalcEditCiastka", suma)
                 CrmOknaTesty.Zadaj(f, "BTextEditVariatSym", vs)
+                CrmOknaTesty.Zadaj(f, "BTextEditKonstSym", "0308")
                 CrmOknaTesty.Zadaj(f, "BTextEditUcel", ucel)
                 f.BarButtonItemUlozZavri.PerformClick()
                 hotovo = True
@@ -99,6 +105,17 @@ Public Class PrikazyOknaTesty
             polozky.BarButtonItemNovy.PerformClick()
             Cakaj(Function() If(hotovo AndAlso Not Application.OpenForms.OfType(Of EditPrikazPol)().Any(Function(x) x.Visible), "zatvorene", Nothing))
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' The user picks the account in the form's account lookup (BLookUpEditXpcBankUcet): the lookup holds the row
+    ''' (EditValueObject) and its value changes, and the form's EditValueChanged handler takes the row into the record.
+    ''' </summary>
+    Private Shared Sub VyberUcet(f As _frmEditDetail, ucet As Guid)
+        Dim lookup As Object = f.Controls.Find("BLookUpEditXpcBankUcet", True).First()
+        Dim riadok = f.EditUnitOfWork.GetObjectByKey(Of tBankovyUcet)(ucet)
+        lookup.EditValueObject = riadok
+        CrmOknaTesty.Zadaj(f, "BLookUpEditXpcBankUcet", riadok)
     End Sub
 
     Private Shared Function Vsetky(c As Control) As IEnumerable(Of Control)
