@@ -273,7 +273,10 @@ Public Class SpracovanieSuboruVyrobHB
 
         If Subory.SubrKontrola(lakySubor) Then
             ' Explorer opens the file with its associated application.
-            Process.Start("explorer.exe", lakySubor)
+            Try
+                Process.Start("explorer.exe", lakySubor)
+            Catch ex As System.ComponentModel.Win32Exception ' no explorer.exe (Mono): the file stays where it was written
+            End Try
         Else
             Info.Oznam(My.Resources.Pro_PrikazHB_NenajdenySubor, lakySubor)
         End If

@@ -140,6 +140,8 @@ Public Module SpolFun
     Public Sub BindSearchLookUpEditLinq(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lQuery As Object, ByVal lDataMember As String,
                                                ByVal lStlpce As String(), Optional ByVal lEditCollection As Object = Nothing, Optional ByVal lSirkaPopup As Integer = 0,
                                                Optional ByVal lSirkaPopupOkna As Integer = 0)
+        ' A query object (014 EditPoziadavka's GetQuery(Of tZariadenie)().Where(...)) feeds the Linq lookup as a QueryHelper over it.
+        If TypeOf lLookUpEdit Is bSearchLookUpEditLinq AndAlso TypeOf lQuery Is IQueryable Then lQuery = New QueryHelper(CType(lQuery, IQueryable), Nothing)
         If TypeOf lLookUpEdit Is bSearchLookUpEditLinq AndAlso TypeOf lQuery Is QueryHelper Then
             CType(lLookUpEdit, bSearchLookUpEditLinq).SetDataSource(CType(lQuery, QueryHelper))
             NastavLookUp(lLookUpEdit, lDisplayMember, Nothing, lDataMember, lStlpce, lSirkaPopupOkna)
