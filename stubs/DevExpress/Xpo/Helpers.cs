@@ -329,6 +329,7 @@ namespace DevExpress.Xpo.Helpers
                 case FunctionOperatorType.AddMonths: return D(0).AddMonths(System.Convert.ToInt32(a[1], CultureInfo.InvariantCulture));
                 case FunctionOperatorType.DateDiffDay: return (int)(D(1).Date - D(0).Date).TotalDays;
                 case FunctionOperatorType.DateDiffMinute: return (int)(D(1) - D(0)).TotalMinutes;
+                case FunctionOperatorType.DateDiffSecond: return (int)(D(1) - D(0)).TotalSeconds;
                 case FunctionOperatorType.IsThisMonth: return a[0] != null && D(0).Year == today.Year && D(0).Month == today.Month;
                 case FunctionOperatorType.IsThisYear: return a[0] != null && D(0).Year == today.Year;
                 case FunctionOperatorType.IsOutlookIntervalToday: return a[0] != null && D(0).Date == today;
