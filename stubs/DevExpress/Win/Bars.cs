@@ -68,6 +68,8 @@ namespace DevExpress.XtraBars
     }
     public partial class BarItemAppearances : StateAppearances
     {
+        // A bar item's state appearances are AppearanceObjectEx (designers cast them for FontSizeDelta).
+        protected override AppearanceObject Create(string name) => new AppearanceObjectEx { Name = name };
     }
     /// <summary>A command of a bar or menu.</summary>
     public partial class BarItem : Component

@@ -128,7 +128,8 @@ namespace DevExpress.Utils
     public partial class BaseAppearanceCollection
     {
         readonly Dictionary<string, AppearanceObject> items = new Dictionary<string, AppearanceObject>();
-        protected AppearanceObject Get(string name) { if (!items.TryGetValue(name, out var a)) items[name] = a = new AppearanceObject(name); return a; }
+        protected AppearanceObject Get(string name) { if (!items.TryGetValue(name, out var a)) items[name] = a = Create(name); return a; }
+        protected virtual AppearanceObject Create(string name) => new AppearanceObject(name);
         public AppearanceObject this[string name] => Get(name);
         public void Reset() { foreach (var a in items.Values) a.Reset(); }
         public void Assign(BaseAppearanceCollection o) { foreach (var kv in o.items) Get(kv.Key).Assign(kv.Value); }
@@ -143,8 +144,9 @@ namespace DevExpress.Utils
         public string GetDisplayText(object val)
         {
             if (val == null || val is DBNull) return "";
+            // A format that cannot be applied (036 bCalcEdit's "{#,##0:#,##0.00 \kg}") shows the plain value, as DevExpress does.
             if (!string.IsNullOrEmpty(FormatString) && val is IFormattable f)
-                return FormatString.Contains("{") ? string.Format(FormatString, val) : f.ToString(FormatString, Format);
+                try { return FormatString.Contains("{") ? string.Format(FormatString, val) : f.ToString(FormatString, Format); } catch (FormatException) { }
             return Convert.ToString(val);
         }
         public void Assign(FormatInfo o) { if (o == null) return; FormatType = o.FormatType; FormatString = o.FormatString; Format = o.Format; }
