@@ -161,4 +161,23 @@ Public Module Dialogy
     Public Function Prvok(Of T As Control)(f As Form, meno As String) As T
         Return DirectCast(f.Controls.Find(meno, True).First(), T)
     End Function
+    ''' <summary>
+    ''' While it runs, each list of broken rules the program shows (frmDialogList) is read into pravidla (kind: text)
+    ''' and closed, as the user closes it.
+    ''' </summary>
+    Public Function ZachytPravidla(pravidla As List(Of String)) As Timer
+        Dim sledovac As New Timer With {.Interval = 300}
+        AddHandler sledovac.Tick,
+            Sub()
+                Dim f = Application.OpenForms.OfType(Of frmDialogList)().FirstOrDefault(Function(x) x.Visible)
+                If f Is Nothing Then Return
+                For Each r As Object In CType(f.GridControl.DataSource, IEnumerable)
+                    pravidla.Add(r.Typ.ToString() & ": " & r.Text)
+                    Console.WriteLine("Porušené pravidlo: " & pravidla.Last())
+                Next
+                f.Close()
+            End Sub
+        sledovac.Start()
+        Return sledovac
+    End Function
 End Module

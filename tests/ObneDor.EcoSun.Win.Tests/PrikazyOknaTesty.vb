@@ -20,7 +20,7 @@ Public Class PrikazyOknaTesty
             Dim hb = Path.Combine(s.Adresar, "HB")
             Dim otvorene As New List(Of String)
             Dim pravidla As New List(Of String)
-            Using zaciatok = KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick()), sledovac = CmmsOknaTesty.ZachytPravidla(pravidla)
+            Using zaciatok = KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick()), sledovac = ZachytPravidla(pravidla)
                 s.Spusti(
                     Sub(okno)
                         Dim ucty As Guid() = Nothing
@@ -55,9 +55,7 @@ Public Class PrikazyOknaTesty
                                 Dim polozky = Vsetky(f).OfType(Of uPanelGridPrikazPol)().First()
                                 Polozka(f, polozky, otvorene, ucty(1), 120.5D, "2024001", "Faktúra 2024001")
                                 Polozka(f, polozky, otvorene, ucty(2), 80D, "2024002", "Faktúra 2024002")
-                                CmmsOknaTesty.Krok("polozky")
                                 Prvok(Of Button)(f, "BSimpleButtonGenerujXML").PerformClick()
-                                CmmsOknaTesty.Krok("xml " & String.Join(" | ", s.Hlasky))
                                 f.BarButtonItemUlozZavri.PerformClick()
                             End Sub)
                             prazdny.PerformClick()
