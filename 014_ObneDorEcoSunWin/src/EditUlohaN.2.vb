@@ -223,7 +223,7 @@ Partial Public Class EditUlohaN
 
     Private Sub InitKalendar()
         ' Status and label are looked up by Id in the storages, and Formular mode skips this step.
-        If Kalendar <> eKalendar.Formular Then
+        If Kalendar <> eKalendar.Formular AndAlso control IsNot Nothing Then
             edStatus.AppointmentStatus = Appointments.Statuses.GetById(EditUloha.StavSchodzky)
             edLabel.AppointmentLabel = Appointments.Labels.GetById(EditUloha.Label)
         End If
