@@ -7,14 +7,17 @@ Option Strict Off
 Public Class CrmOknaTesty
 
     ''' <summary>
-    ''' CRM -> Organizácie opens the organisations' list; Nový opens EditOrganizaciaN; the user enters the name, the ID
-    ''' and the postal address's street and presses Uložiť a zavrieť. The organisation with its address
-    ''' is then in the database.
+    ''' CRM -> Organizácie opens the organisations' list; Nový opens EditOrganizaciaN. On its first tab the user enters
+    ''' the name, the invoicing address (street, city, post code), types the main person's name into the person field
+    ''' and a phone number into the phone field (each makes its record, as the fields do for a new value); on the
+    ''' "Doplnkové" tab the ID and the postal address's street. Uložiť a zavrieť. The organisation is found again in the
+    ''' list, and the database holds it with its addresses, the person and the number.
     ''' </summary>
     <Fact>
-    Public Sub Organizacie_NovaOrganizaciaSAdresou_UlozisaDoDatabazy()
+    Public Sub Organizacie_NovaOrganizaciaSAdresouOsobouATelefonom_UlozisaDoDatabazy()
         Using s As New EcoSunStart()
             Dim editOtvoreny As Boolean = False
+            Dim vZozname As Boolean = False
             Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
                 s.Spusti(
                     Sub(okno)
@@ -26,24 +29,41 @@ Public Class CrmOknaTesty
                             Sub(f)
                                 editOtvoreny = True
                                 Zadaj(f, "BTextEditNazov", "Agrofarma Hron s.r.o.")
-                                Dim adresa = f.Controls.Find("UPanelAdresaPostova", True).First()
-                                Zadaj(adresa, "txtUlica", "Námestie SNP 12")
-                                ' The ID is on the "additional" tab: the user clicks it first.
+                                Dim fakturacna = f.Controls.Find("UPanelAdresaFakturacna", True).First()
+                                Zadaj(fakturacna, "txtUlica", "Hlavná 5")
+                                Zadaj(fakturacna, "cmbMesto", "Brezno")
+                                Zadaj(fakturacna, "cmbPSC", "97701")
+                                Napis(f.Controls.Find("UPanelOsoba1", True).First(), "lkpOsoba", "Mária Kováčová")
+                                Napis(f.Controls.Find("UPanelCisla1", True).First(), "lkpTelefon", "048 611 2233")
+                                ' The ID and the postal address are on the "additional" tab: the user clicks it first.
                                 Karta(f, "grpDoplnkove")
                                 Zadaj(f, "BTextEditID", "AGROHRON")
+                                Zadaj(f.Controls.Find("UPanelAdresaPostova", True).First(), "txtUlica", "Námestie SNP 12")
                                 f.BarButtonItemUlozZavri.PerformClick()
                             End Sub)
                             panel.BarButtonItemNovy.PerformClick()
                             Cakaj(Function() If(editOtvoreny AndAlso Not Application.OpenForms.OfType(Of EditOrganizaciaN)().Any(Function(x) x.Visible), "zatvorene", Nothing))
                         End Using
+                        ' The list shows the new organisation.
+                        panel.RefreshGrid()
+                        Application.DoEvents()
+                        vZozname = Enumerable.Range(0, panel.GridView.RowCount).Any(Function(i) TryCast(panel.GridView.GetRow(i), tOrganizacia)?.Nazov = "Agrofarma Hron s.r.o.")
                     End Sub)
             End Using
             Assert.True(editOtvoreny, "the organisation's edit window did not open")
+            Assert.True(vZozname, "the organisation is not in the list")
             Using uow As New UnitOfWorkEcoSun(s.AppData)
                 Dim org = New XPCollection(Of tOrganizacia)(uow).FirstOrDefault(Function(o) o.Nazov = "Agrofarma Hron s.r.o.")
                 Assert.NotNull(org)
                 Assert.Equal("AGROHRON", org.IdOrganizacie)
                 Assert.Equal("Námestie SNP 12", org.PostovaAdresa.Ulica)
+                Assert.Equal("Hlavná 5", org.FakturacnaAdresa.Ulica)
+                Assert.Equal("Brezno", org.FakturacnaAdresa.Mesto)
+                Assert.Equal("97701", org.FakturacnaAdresa.PSC)
+                Dim osoba = org.Osoby.Cast(Of tOsoba)().Single()
+                Assert.Equal("Mária", osoba.Meno)
+                Assert.Equal("Kováčová", osoba.Priezvisko)
+                Assert.Contains("048 611 2233", New XPCollection(Of tKomunikacneCislo)(uow).Where(Function(c) c.Organizacia IsNot Nothing AndAlso c.Organizacia.Oid = org.Oid).Select(Function(c) c.Cislo))
             End Using
         End Using
     End Sub
@@ -78,7 +98,7 @@ Public Class CrmOknaTesty
     ''' The user switches the main window to the CRM module (its module item) and clicks the agenda item of MenuCRM; the
     ''' window of the given type comes up.
     ''' </summary>
-    Private Shared Function OtvorZMenuCRM(okno As frmMDIEcoSunMain, polozka As String, typOkna As String) As Form
+    Friend Shared Function OtvorZMenuCRM(okno As frmMDIEcoSunMain, polozka As String, typOkna As String) As Form
         If TypeOf okno.MenuMain IsNot MenuCRM Then
             okno.BarManagerMdi.Items.First(Function(i) i.Name = "BarHLAVNE_CRM").PerformClick()
         End If
@@ -93,6 +113,21 @@ Public Class CrmOknaTesty
     Friend Shared Sub Zadaj(f As Control, meno As String, hodnota As Object)
         Dim editor = DirectCast(f.Controls.Find(meno, True).First(), DevExpress.XtraEditors.BaseEdit)
         editor.EditValue = hodnota
+        For Each b As Binding In editor.DataBindings
+            b.WriteValue()
+        Next
+        editor.DoValidate()
+    End Sub
+
+    ''' <summary>
+    ''' Types text into a lookup that takes a new value (its list has no such row): the text goes into the editor's box
+    ''' as the user's keys put it, and the editor is left.
+    ''' </summary>
+    Friend Shared Sub Napis(f As Control, meno As String, text As String)
+        Dim editor = DirectCast(f.Controls.Find(meno, True).First(), DevExpress.XtraEditors.BaseEdit)
+        Dim box = DirectCast(editor.InnerControl, ComboBox)
+        box.Text = text
+        GetType(ComboBox).GetMethod("OnTextUpdate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
         For Each b As Binding In editor.DataBindings
             b.WriteValue()
         Next
@@ -117,7 +152,7 @@ Public Class CrmOknaTesty
     End Function
 
     ''' <summary>Selects the tab page of the form's layout, as the user clicks its header (the page's editors come up).</summary>
-    Private Shared Sub Karta(f As Form, stranka As String)
+    Friend Shared Sub Karta(f As Form, stranka As String)
         For Each lc In Vsetky(f).OfType(Of DevExpress.XtraLayout.LayoutControl)()
             Dim strana = lc.Items.OfType(Of DevExpress.XtraLayout.LayoutGroup)().FirstOrDefault(Function(i) i.Name = stranka)
             If strana Is Nothing Then Continue For
@@ -128,12 +163,12 @@ Public Class CrmOknaTesty
         Assert.Fail("no tab " & stranka)
     End Sub
 
-    Private Shared Function Vsetky(c As Control) As IEnumerable(Of Control)
+    Friend Shared Function Vsetky(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Vsetky(x)))
     End Function
 
     ''' <summary>Lets the window's messages run until podmienka gives something (up to a minute).</summary>
-    Private Shared Function Cakaj(Of T As Class)(podmienka As Func(Of T)) As T
+    Friend Shared Function Cakaj(Of T As Class)(podmienka As Func(Of T)) As T
         Dim koniec = Date.Now.AddSeconds(60)
         Do
             Dim v = podmienka()
