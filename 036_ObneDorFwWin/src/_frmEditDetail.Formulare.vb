@@ -40,7 +40,9 @@ Partial Public Class _frmEditDetail
     Public Sub BindSearchLookUpEditLinq(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lQuery As Object, ByVal lDataMember As String,
                                         ByVal lStlpce As String(), Optional ByVal lSirkaPopup As Integer = 0, Optional ByVal lSirkaPopupOkna As Integer = 0)
         SpolFun.BindSearchLookUpEditLinq(lLookUpEdit, lDisplayMember, lQuery, lDataMember, lStlpce, Nothing, lSirkaPopup, If(lSirkaPopupOkna > 0, lSirkaPopupOkna, lSirkaPopup))
-        Naviaz(TryCast(lLookUpEdit, Control), "EditValue", lDataMember)
+        ' A Linq lookup's "X!" member is the row itself, which goes through EditValueObject (EditValue holds its Oid), as SpolFun binds it.
+        Dim linq = TryCast(lLookUpEdit, bSearchLookUpEditLinq)
+        Naviaz(TryCast(lLookUpEdit, Control), If(linq IsNot Nothing AndAlso linq.jeLinq AndAlso If(lDataMember, "").EndsWith("!"), "EditValueObject", "EditValue"), lDataMember)
     End Sub
 
     ''' <summary>As SpolFun.BindSearchLookUpEditLinq, bound to the collection given.</summary>

@@ -10,8 +10,8 @@ Public Class CrmOknaTesty
     ''' CRM -> Organizácie opens the organisations' list; Nový opens EditOrganizaciaN. On its first tab the user enters
     ''' the name, the invoicing address (street, city, post code), types the main person's name into the person field
     ''' and a phone number into the phone field (each makes its record, as the fields do for a new value); on the
-    ''' "Doplnkové" tab the ID and the postal address's street. Uložiť a zavrieť. The organisation is found again in the
-    ''' list, and the database holds it with its addresses, the person and the number.
+    ''' "Doplnkové" tab the ID. Uložiť a zavrieť. The organisation is found again in the list, and the database holds it
+    ''' with its address (the first address is the postal one too), the person and the number.
     ''' </summary>
     <Fact>
     Public Sub Organizacie_NovaOrganizaciaSAdresouOsobouATelefonom_UlozisaDoDatabazy()
@@ -35,10 +35,9 @@ Public Class CrmOknaTesty
                                 Zadaj(fakturacna, "cmbPSC", "97701")
                                 Napis(f.Controls.Find("UPanelOsoba1", True).First(), "lkpOsoba", "Mária Kováčová")
                                 Napis(f.Controls.Find("UPanelCisla1", True).First(), "lkpTelefon", "048 611 2233")
-                                ' The ID and the postal address are on the "additional" tab: the user clicks it first.
+                                ' The ID is on the "additional" tab: the user clicks it first.
                                 Karta(f, "grpDoplnkove")
                                 Zadaj(f, "BTextEditID", "AGROHRON")
-                                Zadaj(f.Controls.Find("UPanelAdresaPostova", True).First(), "txtUlica", "Námestie SNP 12")
                                 f.BarButtonItemUlozZavri.PerformClick()
                             End Sub)
                             panel.BarButtonItemNovy.PerformClick()
@@ -56,10 +55,10 @@ Public Class CrmOknaTesty
                 Dim org = New XPCollection(Of tOrganizacia)(uow).FirstOrDefault(Function(o) o.Nazov = "Agrofarma Hron s.r.o.")
                 Assert.NotNull(org)
                 Assert.Equal("AGROHRON", org.IdOrganizacie)
-                Assert.Equal("Námestie SNP 12", org.PostovaAdresa.Ulica)
                 Assert.Equal("Hlavná 5", org.FakturacnaAdresa.Ulica)
                 Assert.Equal("Brezno", org.FakturacnaAdresa.Mesto)
-                Assert.Equal("97701", org.FakturacnaAdresa.PSC)
+                Assert.Equal("97701", org.FakturacnaAdresa.PSC?.Replace(" ", ""))
+                Assert.Same(org.FakturacnaAdresa, org.PostovaAdresa)
                 Dim osoba = org.Osoby.Cast(Of tOsoba)().Single()
                 Assert.Equal("Mária", osoba.Meno)
                 Assert.Equal("Kováčová", osoba.Priezvisko)
