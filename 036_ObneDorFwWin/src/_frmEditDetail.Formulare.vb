@@ -40,8 +40,10 @@ Partial Public Class _frmEditDetail
     Public Sub BindSearchLookUpEditLinq(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lQuery As Object, ByVal lDataMember As String,
                                         ByVal lStlpce As String(), Optional ByVal lSirkaPopup As Integer = 0, Optional ByVal lSirkaPopupOkna As Integer = 0)
         SpolFun.BindSearchLookUpEditLinq(lLookUpEdit, lDisplayMember, lQuery, lDataMember, lStlpce, Nothing, lSirkaPopup, If(lSirkaPopupOkna > 0, lSirkaPopupOkna, lSirkaPopup))
-        ' A Linq lookup's "X!" member is the row itself, which goes through EditValueObject (EditValue holds its Oid), as SpolFun binds it.
+        ' A Linq lookup's "X!" member is the row itself, which goes through EditValueObject (EditValue holds its Oid, which its
+        ' EditValueChanged expects whatever the query), as SpolFun binds it for a QueryHelper.
         Dim linq = TryCast(lLookUpEdit, bSearchLookUpEditLinq)
+        If linq IsNot Nothing AndAlso If(lDataMember, "").EndsWith("!") Then linq.jeLinq = True
         Naviaz(TryCast(lLookUpEdit, Control), If(linq IsNot Nothing AndAlso linq.jeLinq AndAlso If(lDataMember, "").EndsWith("!"), "EditValueObject", "EditValue"), lDataMember)
     End Sub
 
