@@ -39,6 +39,10 @@ Public Class EscOknaTesty
                             Sub(f)
                                 editOtvoreny = True
                                 Zadaj(f, "BTextEditCielSC", "Banská Bystrica")
+                                ' The order page's editors bind once the layout has shown them (the form selects that page in Load).
+                                Dim zaciatok = f.Controls.Find("bDateEditZaciatokSC", True).First()
+                                Cakaj(Function() If(zaciatok.Visible, zaciatok, Nothing))
+                                Zadaj(f, "bDateEditZaciatokSC", New Date(2026, 12, 14, 7, 30, 0))
                                 f.BarButtonItemUlozZavri.PerformClick()
                             End Sub)
                             panel.BarButtonItemNovy.PerformClick()
@@ -56,6 +60,7 @@ Public Class EscOknaTesty
                 Assert.NotNull(prikaz)
                 Assert.Equal("Banská Bystrica", prikaz.CielCesty)
                 Assert.Equal(1, prikaz.PrikazCislo)
+                Assert.Equal(New Date(2026, 12, 14, 7, 30, 0), prikaz.PrikazZaciatok)
             End Using
         End Using
     End Sub
