@@ -197,6 +197,8 @@ Public MustInherit Class TerminalEan
         BrinotiaHT682
         BrinotiaHT630
         AndroidDorraTix
+        ' s15g002n: the elcomm terminal of another version (002 uPanelGridKarta.3 lets it export with no warehouse)
+        <ComponentModel.Browsable(False)> elcomm = 4
     End Enum
 
     Public Sub New(ByVal pAWE As AplikaciaWinEcoSun)

@@ -518,6 +518,8 @@ Public Enum eCenoveHladiny
     <Browsable(False)> <Description("Maloobchodná")> MaloobchodnU = 64
     ' s13g021c: the comparative price the labels (021 tParEtikety) default to
     <Browsable(False)> <Description("Porovnávacia cena")> Porovnavacia = 65
+    ' s15g002n: the exact price a card's price dialog stores (002 SpolfunOasis marks the card after it)
+    <Browsable(False)> <Description("Presná cena")> Presny = 66
 End Enum
 
 Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu

@@ -27,6 +27,8 @@ Partial Public Class tDokladOPF
         <Description("Pripravená")> Pripravena = 20
         ' s14g002k: names of the other data version the document windows (002, issue 23) use
         <Description("Uhradená")> Uhradene = 30
+        ' s15g002n: the Roofing state that fills the items' zero corrections (002 EditODPFV)
+        <Browsable(False)> <Description("Zmena položiek")> ZmenaPoloziek = 31
     End Enum
 
     ''' <summary>

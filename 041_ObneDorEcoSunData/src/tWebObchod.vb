@@ -169,6 +169,9 @@ Public Class tWebObchod
         <Description("Podľa služby")> PodlaSluzby = 9
         ' Names another version of the program uses (014 r5f callers).
         Generator = 10
+        ' s15g002n: the shops a card is offered to (002 uPanelKatalogDoplUdaje.3 binds the web-shop box when one exists)
+        <Browsable(False)> <Description("Bez spracovania")> BezSpracovania = 11
+        <Browsable(False)> <Description("Obce")> Obce = 12
     End Enum
 
     <ShowInGrid()>

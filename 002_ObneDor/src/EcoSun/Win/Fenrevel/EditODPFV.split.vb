@@ -538,7 +538,7 @@ Namespace EcoSun.Win.Fenrevel
 
         Private Sub BImageComboBoxEditStavOBJ_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BImageComboBoxEditStavOBJ.EditValueChanged
 
-            If AplikaciaData.SpolocneAppData.Roofing AndAlso TypeOf EditDokladODPFV Is tDokladOPF AndAlso DataSpolFun.MaHodnotu(BImageComboBoxEditStavOBJ.EditValue) AndAlso CInt(BImageComboBoxEditStavOBJ.EditValue) = CInt(eStavOBJ.ZmenaPoloziek) Then
+            If AplikaciaData.SpolocneAppData.Roofing AndAlso TypeOf EditDokladODPFV Is tDokladOPF AndAlso DataSpolFun.MaHodnotu(BImageComboBoxEditStavOBJ.EditValue) AndAlso CInt(BImageComboBoxEditStavOBJ.EditValue) = CInt(tDokladOPF.eStavObjednavky.ZmenaPoloziek) Then
 
                 For Each polObj As tPolOPF In DirectCast(EditDokladODPFV, tDokladOPF).Polozky
                     ' Only zero corrections are filled in, e.g. PotrebneDodat 5 with

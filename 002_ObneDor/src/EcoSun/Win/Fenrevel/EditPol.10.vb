@@ -35,7 +35,7 @@ Partial Public Class EditPol
             If JeVydajZapozickyWelsalio() Then
                 NoveEditPolozka.TagNum1 = DajPercentoZPoloziekDokladu(NoveEditPolozka)
             End If
-            If NoveEditPolozka.PovodCeny = eUkazovatelZiskuPovodCeny._300_PreniesolPredajnuCenu Then NoveEditPolozka.NeuplatnujTovarOdberZlavu = True
+            If NoveEditPolozka.PovodCeny = ePovodCeny.Ind_Cenník Then NoveEditPolozka.NeuplatnujTovarOdberZlavu = True
             If EditPolozka.Zakazka IsNot Nothing Then NoveEditPolozka.Zakazka = EditPolozka.Zakazka
             NoveEditPolozka.MJ = oKarta.Katalog.MJ
             ' DirectCast throws if ParentDoklad is not a tDokladFenrevelShop.

@@ -775,7 +775,7 @@ Namespace EcoSun.Win.Fenrevel
                         ' A tHistoriaCeny row of type Presny for this catalog or card, created
                         ' within the last 10 seconds, is taken as the sign that the dialog saved a
                         ' price. Only then are the card and the catalog marked.
-                        If lUow.Query(Of tHistoriaCeny).Any(Function(h) (h.Katalog = ObjektKartaKatalogOid Or h.SkladKarta = ObjektKartaOid) And h.LogDatumVytvorenia.AddSeconds(10) > Now And h.TypCeny = eTypCeny.Presny) Then
+                        If lUow.Query(Of tHistoriaCeny).Any(Function(h) (h.Katalog = ObjektKartaKatalogOid Or h.SkladKarta = ObjektKartaOid) And h.LogDatumVytvorenia.AddSeconds(10) > Now And h.TypCeny = eCenoveHladiny.Presny) Then
                             lEditKatalogKarta.ObjektKarta.OznacX = "X"
                             lEditKatalogKarta.ObjektKarta.Katalog.OznacX = "X"
                             lEditKatalogKarta.ObjektKarta.Uow.CommitChanges()

@@ -78,7 +78,7 @@ Partial Public Class uPanelGridVe
             If faktura.Objednavky.Count <> 0 Then
                 Dim prislObjednavka As tDokladODPFV = faktura.Objednavky(0).objednavka
                 If prislObjednavka IsNot Nothing Then
-                    If prislObjednavka.Zdroj = eDokladObjednavkyZdroj.Fenrevel Then
+                    If prislObjednavka.Zdroj = eZdrojOBJD.BASE Then
                         ' Organizations are compared by name only, so an invoice whose
                         ' organization has the same name as the order's is left unchanged,
                         ' addresses included.
