@@ -437,6 +437,8 @@ Public Enum eCharakterCeny
     <System.ComponentModel.Browsable(False)> Obstaravacia = 42
     <System.ComponentModel.Browsable(False)> Vypoctova = 43
     <System.ComponentModel.Browsable(False)> Fixna = 44
+    ' s15g002o: the purchase-price character 002's uPanelGridHistoriaCeny gives price type 9
+    <System.ComponentModel.Browsable(False)> NakupnaCena = 45
 End Enum
 
 #End Region
@@ -518,6 +520,8 @@ Public Enum eCenoveHladiny
     <Browsable(False)> <Description("Maloobchodná")> MaloobchodnU = 64
     ' s13g021c: the comparative price the labels (021 tParEtikety) default to
     <Browsable(False)> <Description("Porovnávacia cena")> Porovnavacia = 65
+    ' s15g002o: price type 9 of 002's GridHistoriaCeny (its comments: "cislo 9", the other purchase price)
+    <Browsable(False)> <Description("Ostatná nákupná cena")> OstatnaNakupna = 9
 End Enum
 
 Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu

@@ -129,9 +129,9 @@ Public Class GridHistoriaCeny
 		Dim series As New DevExpress.XtraCharts.Series("series1", DevExpress.XtraCharts.ViewType.Line)
 		series.ArgumentDataMember = "DatZmCeny"
 		Dim lDataMember As String = ""
-		If (leCharakterCeny = eCharakterCeny.CenaSDph) Then
+		If (leCharakterCeny = eCharakterCeny.Maloobchodná) Then
 			lDataMember = "CenaDph"
-		ElseIf (leCharakterCeny = eCharakterCeny.CenaBezDph) Then
+		ElseIf (leCharakterCeny = eCharakterCeny.Veľkoobchodná) Then
 			lDataMember = "CenaBezDph"
 		Else
 			' Prices that are neither with nor without VAT plot the TypCeny field.
@@ -152,9 +152,9 @@ Public Class GridHistoriaCeny
 			BChartControl1.Series.Clear()
 			InitializeChart(leCharakterCeny)
 			Dim lLenDph As String = ""
-			If (leCharakterCeny = eCharakterCeny.CenaSDph) Then
+			If (leCharakterCeny = eCharakterCeny.Maloobchodná) Then
 				lLenDph = " s DPH"
-			ElseIf (leCharakterCeny = eCharakterCeny.CenaBezDph) Then
+			ElseIf (leCharakterCeny = eCharakterCeny.Veľkoobchodná) Then
 				lLenDph = " bez DPH"
 			Else
 				lLenDph = " nepoužívaná"
@@ -181,13 +181,13 @@ Public Class GridHistoriaCeny
 			If oParamVyberuCeny.lCelaHistoria Then
 				' The header is filled only when the focused row has a level from 0 to Cena10 and
 				' a known item; otherwise it is cleared.
-				If HistoriaCenyAktualnyRiadok?.TypCeny IsNot Nothing AndAlso (HistoriaCenyAktualnyRiadok.TypCeny >= 0 AndAlso HistoriaCenyAktualnyRiadok.TypCeny <= eCenoveHladiny.Cena10) AndAlso AktualnaKarta <> String.Empty Then
+				If HistoriaCenyAktualnyRiadok?.TypCeny IsNot Nothing AndAlso (HistoriaCenyAktualnyRiadok.TypCeny >= 0 AndAlso HistoriaCenyAktualnyRiadok.TypCeny <= eCenoveHladiny.Nákupná_cena) AndAlso AktualnaKarta <> String.Empty Then
 					lKodCeny = HistoriaCenyAktualnyRiadok.TypCeny
-					If lKodCeny = eCenoveHladiny.Cena10 Then
+					If lKodCeny = eCenoveHladiny.Nákupná_cena Then
 						lKodCeny = eCenoveHladiny.OstatnaNakupna 'cislo 9
 					End If
-					If lKodCeny = eCenoveHladiny.Nulta Then
-						lKodCeny = eCenoveHladiny.Aktualna 'cislo 1
+					If lKodCeny = eCenoveHladiny.Žiadna_cena Then
+						lKodCeny = eCenoveHladiny.Cena_1 'cislo 1
 					End If
 				Else
 					lMamDataNaZaciatkuHistorie = False
@@ -308,14 +308,14 @@ Public Class GridHistoriaCeny
 			End If
 
 			Dim lKodCeny As Integer = CInt(leCenovaHladina)
-			If lKodCeny = eCenoveHladiny.Cena10 Then
+			If lKodCeny = eCenoveHladiny.Nákupná_cena Then
 				lKodCeny = eCenoveHladiny.OstatnaNakupna 'cislo 9
 			End If
 
 			' dajAktualnuCenu builds member names only for levels up to 9, so any other level
 			' falls back to the current price.
-			If lKodCeny < eCenoveHladiny.Aktualna OrElse lKodCeny > eCenoveHladiny.OstatnaNakupna Then
-				lKodCeny = eCenoveHladiny.Aktualna 'cislo 1
+			If lKodCeny < eCenoveHladiny.Cena_1 OrElse lKodCeny > eCenoveHladiny.OstatnaNakupna Then
+				lKodCeny = eCenoveHladiny.Cena_1 'cislo 1
 			End If
 			UPanelGridHistCeny.BarEditItemMENY.EditValue = leCenovaHladina.ToString()
 			BChartControl1.Series.Clear()
