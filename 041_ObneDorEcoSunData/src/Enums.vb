@@ -609,4 +609,6 @@ Public Enum FakturaTlacakFV
     ' cards' attachments (the attachments come from PribalitAjPrilohyKariet, the print is the Slovak invoice as above)
     FABFAPEVE = SK
     FakturaSPrilohami = SK
+    ' s15g002o: the collective invoice's automatic PDF (002 GenZberneFA), the Slovak invoice as above
+    OasisObyFaTS = SK
 End Enum

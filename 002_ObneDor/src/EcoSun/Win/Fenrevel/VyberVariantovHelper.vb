@@ -23,13 +23,13 @@ Public Class VyberVariantovHelper
         Me.CriteriaVyber = Nothing
         ' Keys are the Integer values of eVariantTyp stored by NaplnZoznam.
         Select Case CType(lToolbarComboItem.Kluc, tKatalog.eVariantTyp)
-            Case tKatalog.eVariantTyp.Vsetky
+            Case tKatalog.eVariantTyp.NeaplikovatVariant
                 Me.CriteriaVyber = Nothing
-            Case tKatalog.eVariantTyp.Sumarne
+            Case tKatalog.eVariantTyp.Sumarny
                 Me.CriteriaVyber = tKatalog.VariantCriteriaLenSumarne(ADE)
-            Case tKatalog.eVariantTyp.Varianty
+            Case tKatalog.eVariantTyp.[Variant]
                 Me.CriteriaVyber = tKatalog.VariantCriteriaLenVarianty(ADE)
-            Case tKatalog.eVariantTyp.BezVariantov
+            Case tKatalog.eVariantTyp.Ziadny
                 Me.CriteriaVyber = tKatalog.VariantCriteriaBezVariantov(ADE)
         End Select
     End Sub
@@ -41,22 +41,22 @@ Public Class VyberVariantovHelper
     Public Overrides Sub NaplnZoznam()
         MyBase.NaplnZoznam()
         Dim lVariantKat As New VyberVariantovItemKat()
-        lVariantKat.Kluc = Convert.ToInt32(tKatalog.eVariantTyp.Vsetky)
+        lVariantKat.Kluc = Convert.ToInt32(tKatalog.eVariantTyp.NeaplikovatVariant)
         lVariantKat.Nazov = "Všetky"
         Me.Zoznam.Add(lVariantKat.Kluc, lVariantKat)
 
         lVariantKat = New VyberVariantovItemKat()
-        lVariantKat.Kluc = Convert.ToInt32(tKatalog.eVariantTyp.Sumarne)
+        lVariantKat.Kluc = Convert.ToInt32(tKatalog.eVariantTyp.Sumarny)
         lVariantKat.Nazov = "Sumárne"
         Me.Zoznam.Add(lVariantKat.Kluc, lVariantKat)
 
         lVariantKat = New VyberVariantovItemKat()
-        lVariantKat.Kluc = Convert.ToInt32(tKatalog.eVariantTyp.Varianty)
+        lVariantKat.Kluc = Convert.ToInt32(tKatalog.eVariantTyp.[Variant])
         lVariantKat.Nazov = "Varianty"
         Me.Zoznam.Add(lVariantKat.Kluc, lVariantKat)
 
         lVariantKat = New VyberVariantovItemKat()
-        lVariantKat.Kluc = CInt(tKatalog.eVariantTyp.BezVariantov)
+        lVariantKat.Kluc = CInt(tKatalog.eVariantTyp.Ziadny)
         lVariantKat.Nazov = "Bez variantov"
         Me.Zoznam.Add(lVariantKat.Kluc, lVariantKat)
     End Sub
