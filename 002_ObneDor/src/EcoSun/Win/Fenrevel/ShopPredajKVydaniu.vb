@@ -375,7 +375,7 @@ Partial Public Class ShopPredajKVydaniu
         If Me.UhradeneHotovost = 0 And Me.UhradeneBezhotovost = 0 Then
             ' Používatel nezadal žiadne úhrady, povedzme že uhrádza celú FA v hotovosti
             ' - Hodnota tPladba.DruhPlatby je 0, lebo Ide o pôvodné vstupné vstupné zadanie hodnôt 
-            HotovostPridat(Me.Paragon.Celkom, tPlatba.eDruhPlatby.VstupnePlatby)
+            HotovostPridat(Me.Paragon.Celkom, tPlatba.eDruhPlatby.Normalna)
         Else
             ' On a refund, cash entered as a negative amount is recorded as typed. Any excess
             ' beyond the total is evened out by a computed positive row. Example: total -20.00 and
@@ -383,23 +383,23 @@ Partial Public Class ShopPredajKVydaniu
             If Me.Paragon.Celkom < 0 Then
                 If Me.UhradeneHotovost < 0 Then
                     ' UhradeneHotovost () bola v tomto momente zadana uzivatelom ako vstupna hodnota, druh platby je 0
-                    HotovostPridat(Me.UhradeneHotovost, tPlatba.eDruhPlatby.VstupnePlatby)
+                    HotovostPridat(Me.UhradeneHotovost, tPlatba.eDruhPlatby.Normalna)
                 End If
                 If Me.UhradeneCelkom < Me.Paragon.Celkom Then
                     ' Hodnota tPladba.DruhPlatby je 1 lebo zostatok po uhrade vypočítava aplikácia
-                    HotovostPridat(Me.Paragon.Celkom - Me.UhradeneCelkom, tPlatba.eDruhPlatby.VypocitanaPlatba)
+                    HotovostPridat(Me.Paragon.Celkom - Me.UhradeneCelkom, tPlatba.eDruhPlatby.Vydavok)
                 End If
             Else
                 ' On a sale, the computed row carries the change as a negative amount. Example:
                 ' total 17.40 and cash 20.00 give rows 20.00 and -2.60.
                 If Me.UhradeneHotovost > 0 Then
-                    HotovostPridat(Me.UhradeneHotovost, tPlatba.eDruhPlatby.VstupnePlatby)
+                    HotovostPridat(Me.UhradeneHotovost, tPlatba.eDruhPlatby.Normalna)
                 End If
                 ' UhradeneHotovost is read from the spin edit, so the cash row added just above
                 ' does not change UhradeneCelkom in this comparison.
                 If Me.UhradeneCelkom > Me.Paragon.Celkom Then
                     ' druh platby = 1 (zostatok uhrady)
-                    HotovostPridat(Me.Paragon.Celkom - Me.UhradeneCelkom, tPlatba.eDruhPlatby.VypocitanaPlatba)
+                    HotovostPridat(Me.Paragon.Celkom - Me.UhradeneCelkom, tPlatba.eDruhPlatby.Vydavok)
                 End If
             End If
         End If
@@ -426,7 +426,7 @@ Partial Public Class ShopPredajKVydaniu
                 Me.bSimpleButtonUhradit.Enabled = (Me.UhradeneCelkom = 0 And Karta = 0)
                 ' Vypis zaostatku na danu uhradu
                 Me.txtZostava.EditValue = Me.ZostavaCelkom
-                Me.txtZostava.Properties.AppearanceReadOnly.ForeColor = Drawing.Color.Red
+                Me.txtZostava.Properties.AppearanceReadOnly.ForeColor = System.Drawing.Color.Red
                 ' Hocico sa da zadat a usporadat si rucne kolko chce do hotovosti a ostatne karta poukazka kupon atd
                 Me.bSpinEditBezhotovost.ReadOnly = False
                 ' The tender buttons, and with them F1–F4, work only while the pending amount has
@@ -446,7 +446,7 @@ Partial Public Class ShopPredajKVydaniu
                 Me.bSimpleButtonUhradit.Enabled = (Karta = 0)
 
                 Me.txtZostava.EditValue = Me.ZostavaCelkom
-                Me.txtZostava.Properties.AppearanceReadOnly.ForeColor = Drawing.Color.Green
+                Me.txtZostava.Properties.AppearanceReadOnly.ForeColor = System.Drawing.Color.Green
                 ' Once settled, the non-cash field is locked and reset to zero. If the value was
                 ' not already zero, the reset raises EditValueChanged, which runs this method once
                 ' more.
@@ -467,7 +467,7 @@ Partial Public Class ShopPredajKVydaniu
                 Me.bSimpleButtonUhradit.Enabled = (Me.UhradeneCelkom = 0 And Karta = 0)
 
                 Me.txtZostava.EditValue = Me.ZostavaCelkom
-                Me.txtZostava.Properties.AppearanceReadOnly.ForeColor = Drawing.Color.Red
+                Me.txtZostava.Properties.AppearanceReadOnly.ForeColor = System.Drawing.Color.Red
                 Me.bSpinEditBezhotovost.ReadOnly = False
                 Me.cmdPlatobnaKarta.Enabled = (Karta > 0)
                 Me.cmdGastroListok.Enabled = (Karta > 0)
@@ -479,7 +479,7 @@ Partial Public Class ShopPredajKVydaniu
                 Me.bSimpleButtonUhradit.Enabled = (Karta = 0)
 
                 Me.txtZostava.EditValue = Me.ZostavaCelkom
-                Me.txtZostava.Properties.AppearanceReadOnly.ForeColor = Drawing.Color.Green
+                Me.txtZostava.Properties.AppearanceReadOnly.ForeColor = System.Drawing.Color.Green
                 Me.bSpinEditBezhotovost.ReadOnly = True
                 Me.cmdPlatobnaKarta.Enabled = False
                 Me.cmdGastroListok.Enabled = False
@@ -690,7 +690,7 @@ Partial Public Class ShopPredajKVydaniu
             Select Case Me.ADE.Nastavenia.PocitacShop.TerminalTyp
                 Case FiscalEcoSun.eTypTerminal.AXA
                     Me.Terminal = New PlatobnyTerminalAXA(Me.ADE, Me.ADE.Nastavenia.PocitacShop.TerminalAxaLanServer, Me.ADE.Nastavenia.PocitacShop.TerminalAxaLanPort, Me.ADE.Nastavenia.PocitacShop.TerminalAxaAplikaciaID, Me.ADE.Nastavenia.PocitacShop.TerminalAxaPosID, Me.ADE.Nastavenia.PocitacShop.TerminalAxaDebug)
-                Case FiscalEcoSun.eTypTerminal.Sonet
+                Case FiscalEcoSun.eTypTerminal.SonetECR2
                     Me.Terminal = New PlatobnyTerminalSonet(Me.ADE)
                 Case Else
                     Me.Terminal = Nothing
@@ -704,7 +704,7 @@ Partial Public Class ShopPredajKVydaniu
                 Info.Zakaz("Platobný terminál, inicializácia neúspešná!", "Chyba: """ & Opis & """.")
             End If
 
-            If Me.ADE.Nastavenia.PocitacShop.TerminalTyp = FiscalEcoSun.eTypTerminal.Sonet Then
+            If Me.ADE.Nastavenia.PocitacShop.TerminalTyp = FiscalEcoSun.eTypTerminal.SonetECR2 Then
                 ' For Sonet a failed test clears Terminal, so card payments are then taken as
                 ' off-terminal.
                 If Not Me.Terminal.Test() Then
