@@ -39,10 +39,10 @@ Partial Public Class GenZberneFA
         ' The flag fixes both the movement type and its code together: 201 with
         ' VyplataEvidencneho, otherwise 101 with ProdejHromadnyFA.
         If lJeVE Then
-            Me.GenrTypPoh = ObneDor.EcoSun.Data.eTpoh.VyplataEvidencneho
+            Me.GenrTypPoh = ObneDor.EcoSun.Data.eTpoh.VE
             typKodPohybu = 201
         Else
-            Me.GenrTypPoh = ObneDor.EcoSun.Data.eTpoh.ProdejHromadnyFA
+            Me.GenrTypPoh = ObneDor.EcoSun.Data.eTpoh.PE
             typKodPohybu = 101
         End If
     End Sub

@@ -23,7 +23,7 @@ Namespace EcoSun.Win.Fenrevel
             ' Payments are settled for every generated invoice before the commit, so those changes
             ' are saved in the same commit.
             For Each ltPF As tDokladPEVE In lGenerovanieZbernychFaktur.VyslednaXpColFaZberne
-                uPanelGridObjednavkyFS.VysporiadatUhradyPF(ltPF, AplikaciaWin, Nothing)
+                uPanelGridObjednavkyFS.VysporiadatUhradyPF(ltPF, AplikaciaWin, Nothing, False)
             Next
 
             EditUnitOfWork.CommitChanges()
@@ -127,7 +127,7 @@ Namespace EcoSun.Win.Fenrevel
 
         Private Sub UlozData()
             ' For PH, the CisloKV and VS values are cleared before saving.
-            If GenrTypPoh = eTpoh.PH Then
+            If GenrTypPoh = eTpoh.VE Then
                 otGenZberParametre.CisloKV = ""
                 otGenZberParametre.VS = ""
             End If
@@ -204,7 +204,7 @@ Namespace EcoSun.Win.Fenrevel
             otGenZberParametre.DatumV = ldatum
             ' Only PF gets a default for DatumP. Otherwise the editor shows Date.MinValue and the
             ' parameter stays empty.
-            If GenrTypPoh = eTpoh.PF Then
+            If GenrTypPoh = eTpoh.PE Then
                 BDateEditDatP.EditValue = ldatum
                 otGenZberParametre.DatumP = ldatum
             Else
@@ -411,7 +411,7 @@ Namespace EcoSun.Win.Fenrevel
         Private Property poslednyNeplatcaDph As Guid
 
         Private Sub UpozorniNaNeplatcuDph()
-            If GenrTypPoh = eTpoh.PF AndAlso
+            If GenrTypPoh = eTpoh.PE AndAlso
                    ADE.PlatcaDPH Then
                 Dim lPeDoklad As tDokladPE
 
@@ -433,7 +433,7 @@ Namespace EcoSun.Win.Fenrevel
                                             AndAlso lPeDoklad.Organizacia.ICDPH.IsEmpty _
                                             AndAlso lPeDoklad.PolozkyBase?.Count > 0 Then
                     Dim lExistujeDph As Boolean = lPeDoklad.PolozkyBase.Cast(Of tPol)().Where(
-                    Function(llPol) llPol.Tdkp IsNot Nothing AndAlso llPol.Tdkp.DphZaPol > 0).Any()
+                    Function(llPol) llPol.DphSadzba IsNot Nothing AndAlso llPol.DphSadzba.Percento > 0).Any()
 
                     If lExistujeDph Then
                         poslednyNeplatcaDph = lPeDoklad.Organizacia.Oid

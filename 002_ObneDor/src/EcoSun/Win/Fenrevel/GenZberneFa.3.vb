@@ -50,18 +50,18 @@ Partial Public Class GenZberneFA : Inherits bXtraForm
 		otGenZberParametre.TypPoh = Me.GenrTypPoh
 		' In this mode the KV number and VS are cleared on every open, so values from the last run
 		' are not reused.
-		If GenrTypPoh = eTpoh.tpOdbytBPV Then
+		If GenrTypPoh = eTpoh.PE Then
             otGenZberParametre.CisloKV = String.Empty
             otGenZberParametre.VS = String.Empty
         End If
 
 
         ' Vyplň Cisiel -ník meny
-        Dim qhMena As New QueryHelper(New XPQuery(Of tMena)(EditUnitOfWork))
+        Dim qhMena As New QueryHelper(New XPQuery(Of tMena)(EditUnitOfWork), Nothing)
 		SpolFun.BindSearchLookUpEditLinq(Me.BSearchLookUpEditLinqKodMeny, "KodMeny", qhMena, "MenaDokladu!", {"KodMeny", "Nazov"}, EditCollection, , 300)
 
 		' Vyplň Cisiel -ník HS
-		Dim qhHS As New QueryHelper(New XPQuery(Of tHS)(EditUnitOfWork))
+		Dim qhHS As New QueryHelper(New XPQuery(Of tHS)(EditUnitOfWork), Nothing)
 		SpolFun.BindSearchLookUpEditLinq(Me.BSearchLookUpEditLinqHS, "Cislo", qhHS, "HS!", {"Cislo", "Nazov"}, EditCollection, , 300)
 
 
@@ -84,7 +84,7 @@ Partial Public Class GenZberneFA : Inherits bXtraForm
 			Me.PovoleneTypy = (From t In q2 Select t.Oid).ToList
 		End If
 		Dim qh As New QueryHelper(New XPQuery(Of tDokladTyp)(EditUnitOfWork), Crpohyb)
-		If GenrTypPoh = eTpoh.tpOdbytBPV Then
+		If GenrTypPoh = eTpoh.PE Then
             SpolFun.BindSearchLookUpEditLinq(Me.BSearchLookUpEditLinqTypZber, "KodNazov", qh, "TypDoslyDokl!", {"Kod", "Nazov", "$KodNazov"}, EditCollection, , 500)
         Else
             SpolFun.BindSearchLookUpEditLinq(Me.BSearchLookUpEditLinqTypZber, "KodNazov", qh, "TypVystDokl!", {"Kod", "Nazov", "$KodNazov"}, EditCollection, , 500)
@@ -105,13 +105,13 @@ Partial Public Class GenZberneFA : Inherits bXtraForm
 		SpolFun.BindImageComboBoxEditEnum(Me.BImageComboBoxEditTriedeniePoloziek, GetType(eTriedeniePolozieDokladu), $"Triedenie", EditObject, False)
 		SpolFun.BindImageComboBoxEditEnum(Me.BImageComboBoxEditTriedenieDokladov, GetType(tGenZberParametre.eTriedenieDokladov), $"TriedenieDokladov", EditObject, False)
 		' Enable DP
-		If GenrTypPoh = eTpoh.tpOdbytBPV Then
+		If GenrTypPoh = eTpoh.PE Then
 			SpolFun.BindXpoTextEdit(Me.BTextEditKV, $"CisloKV", EditCollection, EditObject, False)
 			SpolFun.BindXpoTextEdit(Me.BTextEditVS, $"VS", EditCollection, EditObject, False)
 			SpolFun.BindXpoDateEdit(Me.BDateEditDatumSplatnosti, "DatumSplatnosti", EditCollection, EditObject, DataSourceUpdateMode.OnValidation)
 			SpolFun.BindXpoDateEdit(Me.BDateEditDatP, "DatumP", EditCollection, EditObject, DataSourceUpdateMode.OnValidation)
 		End If
-		Dim Povol As Boolean = GenrTypPoh = eTpoh.tpOdbytBPV
+		Dim Povol As Boolean = GenrTypPoh = eTpoh.PE
 		Me.BTextEditKV.Enabled = Povol
 		Me.BTextEditVS.Enabled = Povol
 		Me.BDateEditDatumSplatnosti.Enabled = Povol
@@ -119,10 +119,10 @@ Partial Public Class GenZberneFA : Inherits bXtraForm
 		Me.BDateEditDatP.Enabled = Povol
 
 		' Init Grid
-		Dim Sort As String = $"{ NameOf(tDokladPE.Organizacia)}.{NameOf(tDokladPE.Organizacia.Nazov)} ASC"
+		Dim Sort As String = $"{ NameOf(tDokladPE.Organizacia)}.{NameOf(tOrganizacia.Nazov)} ASC"
 		' dajPodmienku has to run after MainCollection is created, because it sets that
 		' collection's filter, and before InitAsParent hands the collection to the grid.
-		If GenrTypPoh = eTpoh.tpPrijmBPV Then
+		If GenrTypPoh = eTpoh.VE Then
 			Me.MainCollection = New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tDokladVE))
 			dajPodmienku()
 			Me.UPanelGridDoklady.InitAsParent(Me.MainCollection, GetType(EditVE), Me.AplikaciaWin)
@@ -131,14 +131,14 @@ Partial Public Class GenZberneFA : Inherits bXtraForm
 			dajPodmienku()
 			Me.UPanelGridDoklady.InitAsParent(Me.MainCollection, GetType(EditPE), Me.AplikaciaWin)
 		End If
-		Me.ColumndDatum = Me.UPanelGridDoklady.GridView.PreverVyrobStlpec(NameOf(tDokladPE.Datum))
-		Me.ColumnOrganizacia = Me.UPanelGridDoklady.GridView.PreverVyrobStlpec($"{ NameOf(tDokladPE.Organizacia)}.{NameOf(tDokladPE.Organizacia.Nazov)}")
-		Me.ColumnOrganizaciaPrijemca = Me.UPanelGridDoklady.GridView.PreverVyrobStlpec($"{ NameOf(tDokladPE.AdresaDorucenia)}.{NameOf(tDokladPE.AdresaDorucenia.CelaAdresa)}")
-		Me.ColumnTypDL = Me.UPanelGridDoklady.GridView.PreverVyrobStlpec($"{ NameOf(tDoklad.Typ)}.{NameOf(tDoklad.Typ.KodNazov)}")
-		Me.ColumnCelkom = Me.UPanelGridDoklady.GridView.PreverVyrobStlpec($"{NameOf(tDokladPE.Celkom)}")
-		Me.ColumnZaklad = Me.UPanelGridDoklady.GridView.PreverVyrobStlpec($"{NameOf(tDokladPE.Zaklad)}")
-		Me.ColumnDph = Me.UPanelGridDoklady.GridView.PreverVyrobStlpec($"{NameOf(tDokladPE.Dph)}")
-		Me.ColumnDL = Me.UPanelGridDoklady.GridView.PreverVyrobStlpec($"{NameOf(tDoklad.Cislo)}")
+		Me.ColumndDatum = CType(Me.UPanelGridDoklady.GridView, bGridView).PreverVyrobStlpec(NameOf(tDokladPE.Datum))
+		Me.ColumnOrganizacia = CType(Me.UPanelGridDoklady.GridView, bGridView).PreverVyrobStlpec($"{ NameOf(tDokladPE.Organizacia)}.{NameOf(tOrganizacia.Nazov)}")
+		Me.ColumnOrganizaciaPrijemca = CType(Me.UPanelGridDoklady.GridView, bGridView).PreverVyrobStlpec($"{ NameOf(tDokladPE.AdresaDorucenia)}.{NameOf(tAdresa.CelaAdresa)}")
+		Me.ColumnTypDL = CType(Me.UPanelGridDoklady.GridView, bGridView).PreverVyrobStlpec($"{ NameOf(tDoklad.Typ)}.{NameOf(tDokladTyp.KodNazov)}")
+		Me.ColumnCelkom = CType(Me.UPanelGridDoklady.GridView, bGridView).PreverVyrobStlpec($"{NameOf(tDokladPE.Celkom)}")
+		Me.ColumnZaklad = CType(Me.UPanelGridDoklady.GridView, bGridView).PreverVyrobStlpec($"{NameOf(tDokladPE.Zaklad)}")
+		Me.ColumnDph = CType(Me.UPanelGridDoklady.GridView, bGridView).PreverVyrobStlpec($"{NameOf(tDokladPE.Dph)}")
+		Me.ColumnDL = CType(Me.UPanelGridDoklady.GridView, bGridView).PreverVyrobStlpec($"{NameOf(tDokladFS.Cislo)}")
 
 		' The customer discount option is shown only when some document type is marked as a
 		' standing order.
@@ -172,7 +172,7 @@ Partial Public Class GenZberneFA : Inherits bXtraForm
 
         ' Only delivery notes with no collective invoice that are not collective documents
         ' themselves are offered.
-        povTriedCrit = CriteriaOperator.Parse($"isnull({NameOf(tDokladFS.ZbernaFa)}) And {NameOf(tDokladFS.DL)} = ? And {NameOf(tDokladFS.TypZbernehoDokladu)} = ?", True, eTypZbernyDoklad.None)
+        povTriedCrit = CriteriaOperator.Parse($"isnull({NameOf(tDokladPE.ZbernaFa)}) And {NameOf(tDokladFS.DL)} = ? And {NameOf(tDokladPE.TypZbernehoDokladu)} = ?", True, eTypZbernyDoklad.Doklad)
         podminkaDoklady = CriteriaOperator.Parse($"{NameOf(tDokladFS.Typ)}.{NameOf(tDokladTyp.TypPohybu)}.{NameOf(tTypPohybu.Kod)} = ?", typKodPohybu)
         ' Zeroed notes are excluded only when their total is exactly 0. A zeroed note with a
         ' nonzero total still shows up.

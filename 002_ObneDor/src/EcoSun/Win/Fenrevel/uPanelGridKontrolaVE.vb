@@ -67,7 +67,7 @@ Public Class uPanelGridKontrolaVE
         If lcolumnHodnota IsNot Nothing Then
             lcolumnHodnota.OptionsColumn.AllowEdit = True
             lcolumnHodnota.OptionsColumn.AllowMove = False
-            lcolumnHodnota.AppearanceHeader.FontStyleDelta = Drawing.FontStyle.Bold
+            lcolumnHodnota.AppearanceHeader.FontStyleDelta = System.Drawing.FontStyle.Bold
             lcolumnHodnota.AppearanceCell.FontStyleDelta = FontStyle.Bold
         End If
 
@@ -127,7 +127,7 @@ Public Class uPanelGridKontrolaVE
         If Not UzJeConditionExpresion(zelenepole) Then
             tst1 = New StyleFormatCondition()
             tst1.ApplyToRow = True
-            tst1.Appearance.BackColor = Drawing.Color.LightGreen
+            tst1.Appearance.BackColor = System.Drawing.Color.LightGreen
             tst1.Appearance.Options.UseBackColor = True
             tst1.Condition = FormatConditionEnum.Expression
             tst1.Expression = zelenepole
@@ -138,7 +138,7 @@ Public Class uPanelGridKontrolaVE
         If Not UzJeConditionExpresion(cervenepole) Then
             tst2 = New StyleFormatCondition()
             tst2.ApplyToRow = True
-            tst2.Appearance.BackColor = Drawing.Color.LightPink
+            tst2.Appearance.BackColor = System.Drawing.Color.LightPink
             tst2.Appearance.Options.UseBackColor = True
             tst2.Condition = FormatConditionEnum.Expression
             tst2.Expression = cervenepole
@@ -149,7 +149,7 @@ Public Class uPanelGridKontrolaVE
         If Not UzJeConditionExpresion(modrepole) Then
             tst3 = New StyleFormatCondition()
             tst3.ApplyToRow = True
-            tst3.Appearance.BackColor = Drawing.Color.LightBlue
+            tst3.Appearance.BackColor = System.Drawing.Color.LightBlue
             tst3.Appearance.Options.UseBackColor = True
             tst3.Condition = FormatConditionEnum.Expression
             tst3.Expression = modrepole
@@ -181,7 +181,7 @@ Public Class uPanelGridKontrolaVE
         If textedit Then lpol.Poznamka = sender.editvalue Else lpol.MnozstvoScan = sender.editvalue
         If lGridkontrolaVe IsNot Nothing Then
             lGridkontrolaVe.Polozka = lpol
-            GridView.RefreshRow(GridView.LocateByValue(NameOf(tUcto.Oid), lpol.Oid))
+            GridView.RefreshRow(GridView.LocateByValue(NameOf(tPolFS.Oid), lpol.Oid))
             ' The parent gets the changed row before ordering transport, and focus goes back to
             ' the barcode field only once the order has finished.
             Await lGridkontrolaVe.ObjednajPrepravu(True)
@@ -189,7 +189,7 @@ Public Class uPanelGridKontrolaVE
 
         End If
 
-        GridView.RefreshRow(GridView.LocateByValue(NameOf(tUcto.Oid), lpol.Oid))
+        GridView.RefreshRow(GridView.LocateByValue(NameOf(tPolFS.Oid), lpol.Oid))
         Return True
     End Function
 
