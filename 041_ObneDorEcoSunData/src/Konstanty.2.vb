@@ -739,6 +739,8 @@ Public Enum eTypPripadu
     Risk = 60
     <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Tiket")> <ObneDor.Fw.Data.DescriptionEn("Ticket")>
     Ticket = 61
+    ' s15g002o: the job kind 002's FormZapozicky (loans) lists; not offered in pickers.
+    <System.ComponentModel.Browsable(False)> ZakazkaNaKomplet = 62
 End Enum
 
 

@@ -36,7 +36,7 @@ Public Class FormZapozicky
     Private WithEvents RepositoryPoskodene As bRepositoryItemCalcEdit
     Private WithEvents RepositorySrot As bRepositoryItemCalcEdit
     Public DatumZapozicky As Date = Nothing
-    Private CenovaHladina As eCenovaHladina = eCenovaHladina.Predajna1
+    Private CenovaHladina As eCenovaHladina = eCenovaHladina.Predajná_cena_1
     ''' <summary>
     ''' Extra units of work, one per damaged or scrap document that Generovat creates. They are only
     ''' collected here and never committed by this form. The list must be non-Nothing whenever such
@@ -109,7 +109,7 @@ Public Class FormZapozicky
 
             Dim qhz As New QueryHelper(New XPQuery(Of tPripad)(Uow), CriteriaOperator.Parse($"{NameOf(tPripad.Typ)}=? ", eTypPripadu.ZakazkaNaKomplet))
             qhz.Projekcia = "New(Oid)"
-            SpolFun.BindSearchLookUpEditLinq(BSearchLookUpEditLinqZakazky, NameOf(tZasoby.CisloPopis), qhz, "", {NameOf(tPripad.Cislo), NameOf(tPripad.Popis), "Organizacia.Nazov", "Organizacia.ICO"}, Nothing, 0, 500)
+            SpolFun.BindSearchLookUpEditLinq(BSearchLookUpEditLinqZakazky, NameOf(tPripad.CisloPopis), qhz, "", {NameOf(tPripad.Cislo), NameOf(tPripad.Popis), "Organizacia.Nazov", "Organizacia.ICO"}, Nothing, 0, 500)
 
             Dim qhs As New QueryHelper(New XPQuery(Of tSklad)(Uow), CriteriaOperator.Parse($"{NameOf(tSklad.Zapozickovy)}=? ", True))
             qhs.Projekcia = "New(Oid)"
@@ -170,7 +170,7 @@ Public Class FormZapozicky
                 Try
                     ' The global setting replaces BezOznacenia only once. Later reloads keep the
                     ' replaced level.
-                    If CenovaHladina = eCenovaHladina.BezOznacenia AndAlso uowTemp.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.ZapozicneDenZaCenu > 0 Then
+                    If CenovaHladina = eCenovaHladina.Nemeniť_cenovú_hladinu AndAlso uowTemp.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.ZapozicneDenZaCenu > 0 Then
                         CenovaHladina = uowTemp.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.ZapozicneDenZaCenu
                     End If
 
@@ -189,7 +189,7 @@ Public Class FormZapozicky
                         KartaStavPripadStav.PoslednyPohyb = DajPoslednyPohyb(KartaStavPripadStav, karObj)
                         ' At BezOznacenia no price is computed and ZapozicnaCena keeps its
                         ' default.
-                        If CenovaHladina > eCenovaHladina.BezOznacenia Then
+                        If CenovaHladina > eCenovaHladina.Nemeniť_cenovú_hladinu Then
                             If AplikaciaData.SpolocneAppData.Welsalio Or AplikaciaData.SpolocneAppData.Bratetra Then
                                 ' Daily price from the sales price, taken as a 30-day price and
                                 ' scaled by TagNum1 as a percentage. For example, a price of 300
@@ -244,7 +244,7 @@ Public Class FormZapozicky
         Dim query = From p In luow.Query(Of tPolFS)
                       Where (p.SkladKarta.Oid = karObj.Karta.Oid) AndAlso
                             (p.Prijem_mj <> 0 Or p.Vydaj_mj <> 0) AndAlso
-                            (p.DokladFS.Tpoh = eTPoh.Odovzdanie_Vydaj_dobropis Or p.DokladFS.Tpoh = eTPoh.Vydajka_predaj) AndAlso
+                            (p.DokladFS.Tpoh = eTPoh.VE Or p.DokladFS.Tpoh = eTPoh.VE) AndAlso
                             (p.DokladFS.Zakazka.Oid = karObj.Pripad.Oid) AndAlso
                             (p.DokladFS.DL)
                       Select x = p.DokladFS.Datum
