@@ -33,7 +33,7 @@ Partial Public Class EditShopPredajKlasik
         Dim bGridViewMoveHistory1 As ObneDor.Fw.Win.GridViewMoveHistory = New ObneDor.Fw.Win.GridViewMoveHistory()
         Me.bLayoutControlHlavne = New ObneDor.Fw.Win.bLayoutControl()
         Me.BSpinEditPolozkaCenaCelkom = New ObneDor.Fw.Win.bSpinEdit()
-        Me.bDphSadzba = New ObneDor.EcoSun.Win.Fenrevel.bLookUpEditDphPol()
+        Me.bDphSadzba = New ObneDor.EcoSun.Win.bLookUpEditDphPol()
         Me.bBarManagerPredaj = New DevExpress.XtraBars.BarManager(Me.components)
         Me.BarStatus = New DevExpress.XtraBars.Bar()
         Me.bBarStaticItemKartaStav = New DevExpress.XtraBars.BarStaticItem()

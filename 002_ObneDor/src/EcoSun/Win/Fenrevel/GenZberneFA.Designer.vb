@@ -93,7 +93,7 @@ Partial Class GenZberneFA
         Me.SplitterItem1 = New DevExpress.XtraLayout.SplitterItem()
         Me.BCheckEditPreniestPrilohyDL = New ObneDor.Fw.Win.bCheckEdit()
         Me.layPreniestPrilohyDL = New ObneDor.Fw.Win.bLayoutControlItem()
-        Me.UPanelGridDoklady = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridZberneDoklady()
+        Me.UPanelGridDoklady = New ObneDor.EcoSun.Win.uPanelGridZberneDoklady()
         Me.LayoutControlItem15 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BLayoutControl1.SuspendLayout()
