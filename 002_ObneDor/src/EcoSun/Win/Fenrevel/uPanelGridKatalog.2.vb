@@ -36,7 +36,7 @@ Partial Public Class uPanelGridKatalog
 
 #Region "Metody"
     Public Overrides Sub SetBarBackgroundColor()
-        BarBackgroundColor = Konstanty.BackColorKatalog
+        BarBackgroundColor = ObneDor.EcoSun.Data.Konstanty.BackColorKatalog
     End Sub
 
     Private Sub BarButtonItem1_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem1.ItemClick

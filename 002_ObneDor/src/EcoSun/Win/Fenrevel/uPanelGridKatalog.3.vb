@@ -25,7 +25,7 @@ Partial Public Class uPanelGridKatalog
                 ' collection and alternative-unit codes in tMjPV only by prefix. A short entry can
                 ' therefore match many cards through those two paths.
                 Dim KriterionEan As CriteriaOperator = CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tKatalog.EAN)), EAN)
-                Dim kriterionPodializvovychEAN As CriteriaOperator = CriteriaOperator.Parse(String.Format("{0}[StartsWith({1}, ?)]", NameOf(tKatalog.EANy), NameOf(tMED_Jazyky.Ean)), EAN)
+                Dim kriterionPodializvovychEAN As CriteriaOperator = CriteriaOperator.Parse(String.Format("{0}[StartsWith({1}, ?)]", NameOf(tKatalog.EANy), NameOf(tEANKarty.Ean)), EAN)
                 Dim kriterionPodlaAlternacnichCisiel As CriteriaOperator = CriteriaOperator.Parse("[<tMjPV>][^.Oid = Katalog.Oid And StartsWith(Ean, ?)]", EAN)
 
                 ' This replaces the whole active filter instead of adding to it, so any previous
@@ -344,11 +344,11 @@ Partial Public Class uPanelGridKatalog
     End Sub
 
     Private Sub BarButtonItemSERVIS_VariantyKatalog_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemSERVIS_VariantyKatalog.ItemClick
-        VariantyOprava_Core(OpravaVarianty.eTypOpravy.KatalogOpravaOdkazov)
+        VariantyOprava_Core(OpravaVarianty.eTypOpravy.Katalog_VariantyBezRodicov)
     End Sub
 
     Private Sub BarButtonItemSERVIS_VariantyKarty_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemSERVIS_VariantyKarty.ItemClick
-        VariantyOprava_Core(OpravaVarianty.eTypOpravy.KartaOpravaVarianta)
+        VariantyOprava_Core(OpravaVarianty.eTypOpravy.Karta_VariantyBezPlatnychRodicov)
     End Sub
 
     ''' <summary>
@@ -400,13 +400,13 @@ Partial Public Class uPanelGridKatalog
         End If
         ' Editing categories needs more than Nepovoleny access. Filtering by the category tree
         ' below has no rights check.
-        Dim Dialog = New GridStromKarty(oAplikaciaWin, GetType(tKatalog), DirectCast(FocusedObject, IStromKategorii), Me, eRezimPaneluStromKat.EdititemNaKarte, FocusedObject.Oid, "")
+        Dim Dialog = New GridStromKarty(oAplikaciaWin, GetType(tKatalog), DirectCast(FocusedObject, IStromKategorii), Me, eRezimPaneluStromKat.Zaznam, FocusedObject.Oid, "")
         DirectCast(Dialog, bXtraForm).ShowDialogSun(Me)
     End Sub
 
 
     Private Sub FilterPodlaStromuKategorii()
-        Dim Dialog = New GridStromKarty(oAplikaciaWin, GetType(tKatalog), DirectCast(FocusedObject, IStromKategorii), Me, eRezimPaneluStromKat.FilterPodlaKarty, FocusedObject.Oid, "")
+        Dim Dialog = New GridStromKarty(oAplikaciaWin, GetType(tKatalog), DirectCast(FocusedObject, IStromKategorii), Me, eRezimPaneluStromKat.Filter, FocusedObject.Oid, "")
         DirectCast(Dialog, bXtraForm).ShowDialogSun(Me)
     End Sub
 
@@ -466,7 +466,7 @@ Partial Public Class uPanelGridKatalog
         Else
             EditForm = GetType(EditKatalogKarta)
             If EDP.EditObject IsNot Nothing Then
-                If DirectCast(EDP.EditObject, tKatalog).VariantTyp = tKatalog.eVariantTyp.TypVariantZaznam Then
+                If DirectCast(EDP.EditObject, tKatalog).VariantTyp = tKatalog.eVariantTyp.[Variant] Then
                     If Not CType(ADE, AplikaciaDataEcosun).SpolocneAppData.LorreRex Then
                         EditForm = GetType(EditKatalogVariant)
                     End If

@@ -109,16 +109,16 @@ Partial Public Class uPanelGridKatalog
                 DirectCast(repo, DateEdit).Properties.DisplayFormat.FormatString = "dd.MM.yyyy"
 
 
-            Case eParameterTyp.Boolean
+            Case eParameterTyp.Logicky
                 repo = New bCheckEdit
-            Case eParameterTyp.ComboBoxHodnoty
+            Case eParameterTyp.HodnotaZoZoznamu
                 repo = New bComboBoxEdit
                 ' Zoznam holds semicolon-separated choices, each trimmed. For example, "S; M ;L"
                 ' gives S, M and L.
                 If NovyParameter.Zoznam.IsNotEmpty Then
                     DirectCast(repo, DevExpress.XtraEditors.ComboBoxEdit).Properties.Items.AddRange(NovyParameter.Zoznam.Split(";"c).Select(Function(x) Trim(x)).ToList)
                 End If
-            Case eParameterTyp.CheckedComboBoxHodnoty
+            Case eParameterTyp.ViacHodnotZoZoznamu
                 repo = New bCheckedComboBoxEdit
                 If NovyParameter.Zoznam.IsNotEmpty Then
                     DirectCast(repo, DevExpress.XtraEditors.CheckedComboBoxEdit).Properties.Items.AddRange(NovyParameter.Zoznam.Split(";"c).Select(Function(x) New DevExpress.XtraEditors.Controls.CheckedListBoxItem(Trim(x), False)).ToArray)
