@@ -191,7 +191,7 @@ Public Class GridKontrolaVE
         lDoklad.DeepReload(False)
         ' With DajOtazku False (the Expedícia button) this check is skipped. NastavPocetBalikov
         ' still blocks incomplete scans when Baz is set. An empty collection passes All.
-        If DajOtazku AndAlso (Data.All(Of ObneDor.EcoSun.Data.tPolFS)(Function(x) x.Vydaj = x.MnozstvoScan) = False) Then
+        If DajOtazku AndAlso (Data.All(Function(x) x.Vydaj = x.MnozstvoScan) = False) Then
             Return False
         End If
         ' Scanned quantities must be committed first, because NastavPocetBalikov reloads the
@@ -226,7 +226,7 @@ Public Class GridKontrolaVE
             End If
 
             Dim nemaVsetkoNaskenovane = ade.SpolocneAppData.Baz AndAlso
-               Not ldoklad?.Polozky.Cast(Of Data.tPolFS)().Where(Function(p) p.Katalog IsNot Nothing AndAlso p.Katalog.Charakter <> 30).All(Function(x) x.MnozstvoScan = x.Vydaj)
+               Not ldoklad?.Polozky.Cast(Of ObneDor.EcoSun.Data.tPolFS)().Where(Function(p) p.Katalog IsNot Nothing AndAlso p.Katalog.Charakter <> 30).All(Function(x) x.MnozstvoScan = x.Vydaj)
 
             If nemaVsetkoNaskenovane Then
                 Info.Oznam($"V objednávke {ldoklad.CisloExternejOBJ} nie sú naskenované všetky položy")
@@ -245,7 +245,7 @@ Public Class GridKontrolaVE
                     Dim prepravca = ldoklad.Doprava.Prepravca
                     ' Neurceny and Slovenska_posta cannot be ordered from here; only a message is
                     ' shown.
-                    If {ObneDor.EcoSun.Data.ePrepravca.Neurceny, ObneDor.EcoSun.Data.ePrepravca.Slovenska_posta}.Contains(prepravca) Then
+                    If {ObneDor.EcoSun.Data.ePrepravca.Nedefinovaný, ObneDor.EcoSun.Data.ePrepravca.Slovenska_posta}.Contains(prepravca) Then
                         Info.Oznam($"Vybraná doprava ""{ldoklad.Doprava.Nazov}"" má nastavený nepodporovaný typ prepravy: ""{prepravca}""",
                                    $"Číslo externej obj: {ldoklad.CisloExternejOBJ}")
                     Else
@@ -255,7 +255,7 @@ Public Class GridKontrolaVE
                                        $"Priebeh spracovania:", True, Integer.MinValue, Integer.MaxValue)
                         List.Add(ldoklad)
                         Select Case prepravca
-                            Case ObneDor.EcoSun.Data.ePrepravca.DPD_SDS
+                            Case ObneDor.EcoSun.Data.ePrepravca.SDS
                                 Await SDS(List, ade, dUow)
 
                             Case ObneDor.EcoSun.Data.ePrepravca.GLS
@@ -283,10 +283,10 @@ Public Class GridKontrolaVE
                                 Dim OZ As New Generovanie123kurier(ade, List, True)
                                 OZ.Generovat()
 
-                            Case ObneDor.EcoSun.Data.ePrepravca.tlacDoWebovejFaktury, ObneDor.EcoSun.Data.ePrepravca.vratane_cestovneho_podla_vahy
+                            Case ObneDor.EcoSun.Data.ePrepravca.tlacDoWebovejFaktury, ObneDor.EcoSun.Data.ePrepravca.TopTrans
                                 If ade.SpolocneAppData.Baz Then
                                     VyradDokladZoSkladu(ldoklad)
-                                    If prepravca = ObneDor.EcoSun.Data.ePrepravca.vratane_cestovneho_podla_vahy Then ldoklad.TopTransPoslane = True
+                                    If prepravca = ObneDor.EcoSun.Data.ePrepravca.TopTrans Then ldoklad.TopTransPoslane = True
                                     dUow.CommitChanges()
                                     Info.ListRiadokPridat(DevExpress.XtraEditors.DXErrorProvider.ErrorType.Information,
                                                           "Doklad je pripravený k odberu",
@@ -301,14 +301,14 @@ Public Class GridKontrolaVE
                             Case ObneDor.EcoSun.Data.ePrepravca.Packeta
                                 Await Packeta(List, ade, dUow)
 
-                            Case ObneDor.EcoSun.Data.ePrepravca.CalririoKurier
+                            Case ObneDor.EcoSun.Data.ePrepravca.Calririo
                                 Await CalririoKurierAsync(ldoklad, ade, dUow)
                         End Select
 
                         ' DPD_SDS is excluded because SDS already releases its documents from
                         ' stock. In every other case a failed or skipped order leaves the progress
                         ' list open for the user.
-                        If ade.SpolocneAppData.Baz AndAlso ldoklad.ObjednanaPreprava AndAlso Not prepravca = ObneDor.EcoSun.Data.ePrepravca.DPD_SDS Then
+                        If ade.SpolocneAppData.Baz AndAlso ldoklad.ObjednanaPreprava AndAlso Not prepravca = ObneDor.EcoSun.Data.ePrepravca.SDS Then
                             VyradDokladZoSkladu(ldoklad)
                             dUow.CommitChanges()
                             Info.ListKoniec()
