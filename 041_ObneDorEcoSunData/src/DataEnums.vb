@@ -565,6 +565,8 @@ Public Enum eCharakterPolozkyDph
     <Description("Potvrdený predpis DPH")> PotvrdenyPredpisDph = 100
     <Description("Vrátená záloha")> VratenaZaloha = 110
     <Description("Vystavená FA daňová záloha")> VystavenaFaDaZaloha = 120
+    ' s15g002p: the other data version's VAT-line kind 002's ImportIneXmlEcosunPE gives its base corrections
+    <Description("Korekcia základov")> <System.ComponentModel.Browsable(False)> KorekciaZakladov = 130
 End Enum
 
 #End Region

@@ -222,6 +222,8 @@ Public Enum eFormaUhrady
     ' s14g002k: names of the other data version (002 ExportToXmlMRP eBezUhrady/eSlozenka, ExportToXmlPohoda Koncept/Postova_poukazka: the 'draft' and 'postal' payment types)
     <Browsable(False)> <Description("Bez úhrady")> eBezUhrady = 170
     <Browsable(False)> <Description("Složenka")> eSlozenka = 171
+    ' s15g002p: the other data version's 'by cheque' 002's ExportToXmlPohodaDLvp writes as creditcard
+    <Browsable(False)> <Description("Šekom")> Šekov = 172
 End Enum
 Public Enum eFormaUhradyOrg
     ''' <summary>
@@ -506,6 +508,8 @@ Public Enum eDphVypocet
     <Browsable(False)> <Description("Prepočet na cenu vrátane poukazov")> VypocetJePrepocetNaCenuVratanePoukazy = 100
     ' s14g002k: names of the other data version the document windows (002, issue 23) use
     <Browsable(False)> Evidencny = 170
+    ' s15g002p: the other data version's VAT method 002's ImportIneXmlEcosunPE gives imported receipts
+    <Browsable(False)> <Description("Koncová cena")> KoncovaCena = 110
 End Enum
 
 Public Enum eDmvZmenaSadzbyPreKategoriu
@@ -586,11 +590,16 @@ Public Enum eDpdProduct
     <Description("DPD Guarantee")> <DescriptionEN("DPD Guarantee")> DPD_Guarantee = 2
     <Description("DPD Home")> <DescriptionEN("DPD Home")> DPD_Home = 9
     <Description("Parcelshop Delivery")> <DescriptionEN("Parcelshop Delivery")> Parcelshop_Delivery = 17
+    ' s15g002p: the other data version's products 002's GenerovanieDPD sends (b2c / b2b recipients)
+    <Browsable(False)> Next_Day = 100
+    <Browsable(False)> Parelcel_Shop = 101
 End Enum
 
 Public Enum eDpdSluzba
     <Description("DPD")> <DescriptionEN("DPD")> DPD = 0
     <Description("DPD Shipper")> <DescriptionEN("DPD Shipper")> DPDShipper = 1
+    ' s15g002p: the other data version's carrier 002's GenerovanieDPD cuts recipient names to 35 characters for
+    <Browsable(False)> BSservis = 2
 End Enum
 
 Public Enum eDpdStavDoruceniaBalika

@@ -411,6 +411,11 @@ Public Enum EnumPravnySubjekt
     ' s13g021d: 021 WebObchodVFP's partner code "O" (a foreign partner)
     <ComponentModel.Browsable(False)> Zahranicny_partner = 7
     <System.ComponentModel.Browsable(False)> _Nik = 8 ' 003 uPanelGridAdresaPam: another version's "no legal subject" of an organization not filled in
+    ' s15g002p: names of the other data version 002's ImportIneJJ (flag "o") and ImportIneXmlEcosunPE (legal-form texts) use
+    <System.ComponentModel.Browsable(False)> OsobaPODA = 9
+    <System.ComponentModel.Browsable(False)> FyzickaBezIco = 10
+    <System.ComponentModel.Browsable(False)> PravnickaBezIco = 11
+    <System.ComponentModel.Browsable(False)> NeznamaZemePanamska = 12
 End Enum
 
 Public Enum EnumTestovanieSpecifikaciaDodavatela

@@ -1206,6 +1206,8 @@ Public Enum eTypKarty
     ' s14g021e: the other data version's credit/debit amount cards; 021's Shoptet feed writes them as gift_certificate/service
     <System.ComponentModel.Browsable(False)> CastkaKreditovaYYY = 173
     <System.ComponentModel.Browsable(False)> CastkaDebetovaXXX = 174
+    ' s15g002p: the other data version's card kind 002's ExportToXmlOrionVED writes as item_type Z
+    <System.ComponentModel.Browsable(False)> Finalny_produkt = 175
 End Enum
 
 Public Enum eTypMJ
@@ -1368,4 +1370,7 @@ Public Enum eTpoh
     <System.ComponentModel.Browsable(False)> NA_ROZVOZ = 1172
     <System.ComponentModel.Browsable(False)> PEZA = 1174
     <System.ComponentModel.Browsable(False)> OP = 1175
+    ' s15g002p: the other data version's names 002's ImportIneXmlEcosunPE branches on; its two callers (uPanelGridPe.8) pass these
+    <System.ComponentModel.Browsable(False)> Prijemka_PE = zostatocnaPokladnica
+    <System.ComponentModel.Browsable(False)> Faktura_FS = otocenaPokladnica
 End Enum

@@ -21,6 +21,7 @@ namespace DevExpress.Spreadsheet
         public void LoadDocument(string path)
         {
             package = File.ReadAllBytes(path);
+            Path = path;
             sheets.Clear(); Worksheets.Clear();
             using (var zip = new ZipArchive(new MemoryStream(package), ZipArchiveMode.Read))
                 foreach (var e in zip.Entries.Where(e => e.FullName.StartsWith("xl/worksheets/") && e.FullName.EndsWith(".xml")).OrderBy(e => e.FullName))
@@ -28,7 +29,7 @@ namespace DevExpress.Spreadsheet
                     {
                         var doc = XDocument.Load(s);
                         sheets.Add((e.FullName, doc));
-                        Worksheets.Add(new Worksheet(doc.Root.Element(S + "sheetData"), Path.GetFileNameWithoutExtension(e.FullName)));
+                        Worksheets.Add(new Worksheet(doc.Root.Element(S + "sheetData"), System.IO.Path.GetFileNameWithoutExtension(e.FullName)));
                     }
         }
 
@@ -53,7 +54,7 @@ namespace DevExpress.Spreadsheet
 
     public partial class Worksheet
     {
-        internal Worksheet(XElement sheetData, string name) { nazov = name; Rows = new RowCollection(sheetData); }
+        internal Worksheet(XElement sheetData, string name) { nazov = name; Rows = new RowCollection(sheetData) { owner = this }; }
         string nazov;
         public string Name { get => nazov; set { nazov = value; if (xl != null) xl.Name = value; } }
         public RowCollection Rows { get; }
@@ -74,7 +75,7 @@ namespace DevExpress.Spreadsheet
         internal RowCollection(XElement data) { this.data = data; }
         static int Num(XElement r) => (int?)r.Attribute("r") ?? 0;
         public int LastUsedIndex => data == null || !data.Elements().Any() ? -1 : data.Elements().Max(Num) - 1;
-        public Row this[int index] => new Row(data?.Elements().FirstOrDefault(r => Num(r) == index + 1)) { xlRow = xl?.Row(index + 1), kniha = kniha };
+        public Row this[int index] => new Row(data?.Elements().FirstOrDefault(r => Num(r) == index + 1)) { xlRow = xl?.Row(index + 1), kniha = kniha, harok = owner, index = index };
         public void Remove(int index)
         {
             if (data == null) return;

@@ -77,7 +77,7 @@ namespace DevExpress.Spreadsheet
         internal Worksheet(IXLWorksheet ws, Workbook wb)
         {
             xl = ws; kniha = wb; nazov = ws.Name;
-            Rows = new RowCollection(null) { xl = ws, kniha = wb };
+            Rows = new RowCollection(null) { xl = ws, kniha = wb, owner = this };
             Columns = new ColumnCollection(ws);
             Pictures = new PictureCollection(this);
         }

@@ -412,11 +412,11 @@ Public Class ExportToXmlOrionVED
             Select Case lPolFS.SkladKarta.Typ
                 Case eTypKarty.Surovina
                     PridajVystupRiadok(Vystup, "item_type", "Z", 1)
-                Case eTypKarty.Polotovar
+                Case eTypKarty.PolotovarVyroby
                     PridajVystupRiadok(Vystup, "item_type", "Z", 1)
                 Case eTypKarty.Výrobok
                     PridajVystupRiadok(Vystup, "item_type", "Z", 1)
-                Case eTypKarty.Obchodny_tovar
+                Case eTypKarty.Tovar
                     PridajVystupRiadok(Vystup, "item_type", "O", 1)
                 Case eTypKarty.Finalny_produkt
                     PridajVystupRiadok(Vystup, "item_type", "Z", 1)

@@ -49,7 +49,7 @@ Public Class ExportToXmlPohodaDLvp
         Dim PrefixSuboru As String = ""
         PrefixSuboru = "FenrevelPohoda"
         ' All four file names come from one prefix, so changing it renames all of them together.
-        InicializujParametre(PrefixSuboru, tempUserDirectory, PrefixSuboru & ".xml", PrefixSuboru & ".xsd", PrefixSuboru & ".xml", PrefixSuboru & ".xsd")    'spustenie metody start v potomkovi
+        InicializujParametre(PrefixSuboru, tempUserDirectory, PrefixSuboru & ".xml", PrefixSuboru & ".xsd", PrefixSuboru & ".xml", PrefixSuboru & ".xsd", 0)    'spustenie metody start v potomkovi
         PohodaXmlVE()
 
     End Sub
@@ -525,19 +525,19 @@ Public Class ExportToXmlPohodaDLvp
     Sub invoicePayment(ByVal riadokPayment As tDokladVE)
         lXml.AddElementByParentIndex("_pri_prijemkaHeader", "_inv_paymentType", pocetKodov)
         Select Case riadokPayment.FormaUhrady
-            Case eFormaUhrady.NeurceneEnum
+            Case eFormaUhrady.Nedefinovane
                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "draft") '<typ:itemPayment id="0">draft</typ:itemPayment> <typ:itemPayment id="1">cash</typ:itemPayment> <typ:itemPayment id="2">draft</typ:itemPayment> <typ:itemPayment id="3">delivery</typ:itemPayment> <typ:itemPayment id="4">encashment</typ:itemPayment>
-            Case eFormaUhrady.Dobierkou
+            Case eFormaUhrady.DOB
                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "cash") '<typ:itemPayment id="0">draft</typ:itemPayment> <typ:itemPayment id="1">cash</typ:itemPayment> <typ:itemPayment id="2">draft</typ:itemPayment> <typ:itemPayment id="3">delivery</typ:itemPayment> <typ:itemPayment id="4">encashment</typ:itemPayment>
-            Case eFormaUhrady.Kartou
+            Case eFormaUhrady.PlatobnaKarta
                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "delivery")  '<typ:itemPayment id="0">draft</typ:itemPayment> <typ:itemPayment id="1">cash</typ:itemPayment> <typ:itemPayment id="2">draft</typ:itemPayment> <typ:itemPayment id="3">delivery</typ:itemPayment> <typ:itemPayment id="4">encashment</typ:itemPayment>
             Case eFormaUhrady.Inkaso
                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "encashment")
-            Case eFormaUhrady.Kompenzaciou
+            Case eFormaUhrady.ZAP
                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "compensation")
-            Case eFormaUhrady.PosÚou
+            Case eFormaUhrady.Postou
                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "postal")
-            Case eFormaUhrady.ZĺLohouHotovos
+            Case eFormaUhrady.ZauctPreddavku
                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "advance")
             Case eFormaUhrady.Šekov
                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaHeader/_inv_paymentType", "_inv_paymentType", pocetKodov, 0, "_typ_paymentType", "creditcard")
@@ -619,18 +619,18 @@ Public Class ExportToXmlPohodaDLvp
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaDetail/_pri_prijemkaItem", "_pri_prijemkaItem", indexPolozky, citac, "_pri_rateVAT", "none")
                 Else
                     Select Case lsarza.PolFS.DphSadzba.TypDph
-                        Case eDphTyp.NeurčenéDPH
+                        Case eDphTyp.Nulová
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaDetail/_pri_prijemkaItem", "_pri_prijemkaItem", indexPolozky, citac, "_pri_rateVAT", "none")
                         ' A reduced rate at level Tretia is exported as "third"; any other reduced
                         ' rate is exported as "low".
-                        Case eDphTyp.NižšiaSadzba
-                            If dly.DphSadzba.Uroven = eDphUroven.Tretia Then
+                        Case eDphTyp.Znížená
+                            If dly.DphSadzba.Uroven = eDphUroven.Druhá Then
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaDetail/_pri_prijemkaItem", "_pri_prijemkaItem", indexPolozky, citac, "_pri_rateVAT", "third") 'od27092023
                             Else
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaDetail/_pri_prijemkaItem", "_pri_prijemkaItem", indexPolozky, citac, "_pri_rateVAT", "low") 'od27092023
                             End If
 
-                        Case eDphTyp.ZákladnáSadzba
+                        Case eDphTyp.Základná
                             Dim aaa As Boolean = True
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaDetail/_pri_prijemkaItem", "_pri_prijemkaItem", indexPolozky, citac, "_pri_rateVAT", "none")
                     End Select
@@ -714,15 +714,15 @@ Public Class ExportToXmlPohodaDLvp
                     lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaDetail/_pri_prijemkaItem", "_pri_prijemkaItem", indexPolozky, citac, "_pri_rateVAT", "none")
                 Else
                     Select Case CType(dly, tPol).DphSadzba.TypDph
-                        Case eDphTyp.NeurčenéDPH
+                        Case eDphTyp.Nulová
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaDetail/_pri_prijemkaItem", "_pri_prijemkaItem", indexPolozky, citac, "_pri_rateVAT", "none")
-                        Case eDphTyp.NižšiaSadzba
-                            If CType(dly, tPol).DphSadzba.Uroven = eDphUroven.Tretia Then
+                        Case eDphTyp.Znížená
+                            If CType(dly, tPol).DphSadzba.Uroven = eDphUroven.Druhá Then
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaDetail/_pri_prijemkaItem", "_pri_prijemkaItem", indexPolozky, citac, "_pri_rateVAT", "third") 'od27092023
                             Else
                                 lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaDetail/_pri_prijemkaItem", "_pri_prijemkaItem", indexPolozky, citac, "_pri_rateVAT", "low") 'od27092023
                             End If
-                        Case eDphTyp.ZákladnáSadzba
+                        Case eDphTyp.Základná
                             lXml.SetElementValueByParentPath("//_dat_dataPack/_dat_dataPackItem/_pri_prijemka/_pri_prijemkaDetail/_pri_prijemkaItem", "_pri_prijemkaItem", indexPolozky, citac, "_pri_rateVAT", "high") 'od27092023
                     End Select
                 End If

@@ -40,8 +40,8 @@ Public Class GenerovanieDPD
 
     Public Function ShipmentAddressType(product As eDpdProduct) As String
         If product = eDpdProduct.Parelcel_Shop Then Return "b2b"
-        If product = eDpdProduct.Classic OrElse product = eDpdProduct.Next_Day Then Return "b2c"
-        If product = eDpdProduct.Point_Shop Then Return "psd"
+        If product = eDpdProduct.DPD_Classic OrElse product = eDpdProduct.Next_Day Then Return "b2c"
+        If product = eDpdProduct.Parcelshop_Delivery Then Return "psd"
         Return ""
 
     End Function
@@ -153,8 +153,8 @@ Public Class GenerovanieDPD
     End Function
 
     Private Function NaplnData(dok As tDokladVE) As DpdJSON
-        If ADE.Nastavenia.GlobalOasis.DpdProdukt = eDpdProduct.Nezadany Then
-            _DpdProduct = eDpdProduct.Classic
+        If ADE.Nastavenia.GlobalOasis.DpdProdukt = eDpdProduct.Nič Then
+            _DpdProduct = eDpdProduct.DPD_Classic
         Else
             _DpdProduct = ADE.Nastavenia.GlobalOasis.DpdProdukt
         End If
@@ -307,9 +307,9 @@ Public Class GenerovanieDPD
                 Dim nProdukt As Integer = 0
                 If Integer.TryParse(objednavka, nProdukt) Then
                     Shipment.services.parcelShopDelivery = New ParcelShopDelivery With {.parcelShopId = nProdukt}
-                    _DpdProduct = eDpdProduct.Point_Shop
-                    Shipment.product = eDpdProduct.Point_Shop
-                    Shipment.addressRecipient.type = ShipmentAddressType(eDpdProduct.Point_Shop)
+                    _DpdProduct = eDpdProduct.Parcelshop_Delivery
+                    Shipment.product = eDpdProduct.Parcelshop_Delivery
+                    Shipment.addressRecipient.type = ShipmentAddressType(eDpdProduct.Parcelshop_Delivery)
                 End If
             End If
         End If
@@ -319,13 +319,13 @@ Public Class GenerovanieDPD
             Dim notf As New Notification
             notf.destination = Shipment.addressRecipient.phone
             notf.type = 3 'sms
-            notf.rule = If(DpdProduct = eDpdProduct.Point_Shop, 902, 1)
+            notf.rule = If(DpdProduct = eDpdProduct.Parcelshop_Delivery, 902, 1)
             notf.language = "SK"
             Shipment.services.notifications.notification.Add(notf)
         End If
 
         Dim Wood = ADE.SpolocneAppDataEcoSun.Wood
-        If dok.FormaUhrady = eFormaUhrady.Dobierka Then
+        If dok.FormaUhrady = eFormaUhrady.DOB Then
             Dim BankId = DajBankId(dok)
             If BankId.IsNotEmpty Then
                 Dim codNew As New Cod()

@@ -76,9 +76,9 @@ Public Class HromadnaPredkontaciaOasis
         BindSearchLookUpEditLinq(BSearchLookUpEditVENesklKarta, "Katalog.Cislo", lQueryHelperNesklKarta, NameOf(HromadnaPredkontaciaOasisHelper.ZaokVENesklKarta), {"Katalog.Cislo", "Katalog.Nazov"}, EditObject, 0, 750)
         BindSearchLookUpEditLinq(BSearchLookUpEditPENesklKarta, "Katalog.Cislo", lQueryHelperNesklKarta, NameOf(HromadnaPredkontaciaOasisHelper.ZaokPENesklKarta), {"Katalog.Cislo", "Katalog.Nazov"}, EditObject, 0, 750)
 
-        If oTpoh = eTpoh.VychodzieT Then
+        If oTpoh = eTpoh.VE Then
             BSearchLookUpEditVENesklKarta.Enabled = True
-        ElseIf oTpoh = eTpoh.PrijateT Then
+        ElseIf oTpoh = eTpoh.PE Then
             BSearchLookUpEditPENesklKarta.Enabled = True
         End If
 
@@ -107,14 +107,14 @@ Public Class HromadnaPredkontaciaOasis
             LayoutControlItemDateOd.ContentVisible = False
             LayoutControlItemDateDo.ContentVisible = False
             Select Case akaHodnota
-                Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.Obdobie
+                Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.ZaObdobie
                     LayoutControlItemObdobie.ContentVisible = True
-                Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.OznStr
-                Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.OznZak
-                Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.RozsDat
+                Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.OznacX
+                Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.OznaxV
+                Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.RozsahDatumov
                     LayoutControlItemDateOd.ContentVisible = True
                     LayoutControlItemDateDo.ContentVisible = True
-                Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.AllDoklady
+                Case HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie.Vsetky
             End Select
         End If
     End Sub
@@ -141,9 +141,9 @@ Public Class HromadnaPredkontaciaOasis
         End If
         LayoutControlItemVE.ContentVisible = False
         LayoutControlItemPE.ContentVisible = False
-        If oTpoh = eTpoh.VychodzieT Then
+        If oTpoh = eTpoh.VE Then
             LayoutControlItemVE.ContentVisible = True
-        ElseIf oTpoh = eTpoh.PrijateT Then
+        ElseIf oTpoh = eTpoh.PE Then
             LayoutControlItemPE.ContentVisible = True
         End If
         ' Runs once per Load and appends the movement type to the group caption.

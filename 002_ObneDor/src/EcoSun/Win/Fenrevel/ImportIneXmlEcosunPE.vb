@@ -452,7 +452,7 @@ Public Class ImportIneXmlEcosunPE
                 CType(Doklad, tDokladFenrevelShop).Organizacia.FakturacnaAdresa = VytvorAdresu(pDoklad.VlastnaOrganizacia.FakturacnaAdresa, uow)
                 CType(Doklad, tDokladFenrevelShop).Organizacia.Adresy.Add(CType(Doklad, XpoEcoSun).VlastnaOrganizacia.FakturacnaAdresa)
             End If
-            CType(Doklad, tDokladFenrevelShop).FakturacnaAdresa = CType(Doklad, XpoEcoSun).VlastnaOrganizacia.FakturacnaAdresa
+            CType(Doklad, tDoklad).FakturacnaAdresa = CType(Doklad, XpoEcoSun).VlastnaOrganizacia.FakturacnaAdresa
 
             If pDoklad.Organizacia.PostovaAdresa IsNot Nothing Then
                 If pDoklad.Organizacia.FakturacnaAdresa.Oid <> pDoklad.VlastnaOrganizacia.PostovaAdresa.Oid Then
@@ -648,9 +648,9 @@ Public Class ImportIneXmlEcosunPE
         org.ICDPH = xmlOrg.ICDPH
         ' Bazova trieda Organizacia
         org.Nazov = xmlOrg.Nazov
-        org.Telefon = VytvorKomunikacneCislo(uow, org, Data.eTypCisla.Telefon, xmlOrg.Telefon)
+        org.Telefon = VytvorKomunikacneCislo(uow, org, Data.eTypCisla.Telefón, xmlOrg.Telefon)
         org.Mobil = VytvorKomunikacneCislo(uow, org, Data.eTypCisla.Mobil, xmlOrg.Mobil)
-        org.Mail = VytvorKomunikacneCislo(uow, org, Data.eTypCisla.WebEmail, xmlOrg.Mail)
+        org.Mail = VytvorKomunikacneCislo(uow, org, Data.eTypCisla.Mail, xmlOrg.Mail)
         org.FakturacnaAdresa = VytvorAdresu(xmlOrg.FakturacnaAdresa, uow)
         org.PostovaAdresa = VytvorAdresu(xmlOrg.PostovaAdresa, uow)
         ' The enum value is copied first and then overridden by the text form. Option Compare Text
@@ -658,20 +658,20 @@ Public Class ImportIneXmlEcosunPE
         ' Ine.
         org.PravnySubjekt = xmlOrg.PravnySubjekt
         Select Case xmlOrg.PravnySubjektString
-            Case Data.EnumPravnySubjekt.Fyzicka.ToString
-                org.PravnySubjekt = Data.EnumPravnySubjekt.Fyzicka
+            Case Data.EnumPravnySubjekt.Fyzický.ToString
+                org.PravnySubjekt = Data.EnumPravnySubjekt.Fyzický
             Case Data.EnumPravnySubjekt.FyzickaBezIco.ToString
                 org.PravnySubjekt = Data.EnumPravnySubjekt.FyzickaBezIco
-            Case Data.EnumPravnySubjekt.Ine.ToString
-                org.PravnySubjekt = Data.EnumPravnySubjekt.Ine
+            Case Data.EnumPravnySubjekt.Nezaradený.ToString
+                org.PravnySubjekt = Data.EnumPravnySubjekt.Nezaradený
             Case Data.EnumPravnySubjekt.NeznamaZemePanamska.ToString
                 org.PravnySubjekt = Data.EnumPravnySubjekt.NeznamaZemePanamska
-            Case Data.EnumPravnySubjekt.Obchodna.ToString
-                org.PravnySubjekt = Data.EnumPravnySubjekt.Obchodna
+            Case Data.EnumPravnySubjekt.Právnický.ToString
+                org.PravnySubjekt = Data.EnumPravnySubjekt.Právnický
             Case Data.EnumPravnySubjekt.PravnickaBezIco.ToString
                 org.PravnySubjekt = Data.EnumPravnySubjekt.PravnickaBezIco
             Case Else
-                org.PravnySubjekt = Data.EnumPravnySubjekt.Ine
+                org.PravnySubjekt = Data.EnumPravnySubjekt.Nezaradený
         End Select
 
         Return org
@@ -993,11 +993,11 @@ Public Class ImportIneXmlEcosunPE
 
             ' The card class follows the XML Charakter. Any other value falls back to a stock
             ' card.
-            If contiKatalog.Charakter = Data.eCharakterKarty.Skladova Then
+            If contiKatalog.Charakter = Data.eCharakterKarty.Skladová Then
                 Karta = New tKartaSkladova(lokalnyUow)
-            ElseIf contiKatalog.Charakter = Data.eCharakterKarty.Neskladova Then
+            ElseIf contiKatalog.Charakter = Data.eCharakterKarty.Neskladová Then
                 Karta = New tKartaNeskladova(lokalnyUow)
-            ElseIf contiKatalog.Charakter = Data.eCharakterKarty.Komisna Then
+            ElseIf contiKatalog.Charakter = Data.eCharakterKarty.Komis Then
                 Karta = New tKartaKomis(lokalnyUow)
             ElseIf contiKatalog.Charakter = Data.eCharakterKarty.Obal Then
                 Karta = New tKartaObal(lokalnyUow)
@@ -1037,7 +1037,7 @@ Public Class ImportIneXmlEcosunPE
             korekciaDph = VytvorKorekciuDph(pHlavicka, uow, pDoklad, Data.eDphTyp.Znížená)
         End If
         If CType(pHlavicka, tDoklad).ZakladNulova <> pDoklad.ZakladNulova Then
-            korekciaDph = VytvorKorekciuDph(pHlavicka, uow, pDoklad, Data.eDphTyp.Nulova)
+            korekciaDph = VytvorKorekciuDph(pHlavicka, uow, pDoklad, Data.eDphTyp.Nulová)
         End If
 
         If korekciaDph IsNot Nothing Then

@@ -28,7 +28,7 @@ Public Class ImportIne_OrionSSCC
 
             _excel = New Workbook
             AplikaciaWin.WaitCursorStart()
-            _excel.LoadDocument(ExcelCestaNazov, DocumentFormat.Xlsx)
+            _excel.LoadDocument(ExcelCestaNazov, Spreadsheet.DocumentFormat.Xlsx)
             AplikaciaWin.WaitCursorEnd()
             Return _excel
         End Get
