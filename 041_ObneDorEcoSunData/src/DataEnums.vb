@@ -267,6 +267,8 @@ Public Enum eCharakterKarty
     <System.ComponentModel.Browsable(False)> SLUZBA_TRANSPORT = 45
     ' s14g002k: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> Material = 49
+    ' s15g002p: the other data version's catalogue character 002's ImportIne_ZalvivelCsv gives the catalogues of its consignment cards
+    <System.ComponentModel.Browsable(False)> Katalogova = 50
 End Enum
 
 #End Region

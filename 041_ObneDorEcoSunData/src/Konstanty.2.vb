@@ -1208,6 +1208,8 @@ Public Enum eTypKarty
     <System.ComponentModel.Browsable(False)> CastkaDebetovaXXX = 174
     ' s15g002p: the other data version's card kind 002's ExportToXmlOrionVED writes as item_type Z
     <System.ComponentModel.Browsable(False)> Finalny_produkt = 175
+    ' s15g002p: the other data version's unclassified card kind 002's ImportIneCsvShellFakturaDosla gives new cards
+    <System.ComponentModel.Browsable(False)> Nezaradene = 176
 End Enum
 
 Public Enum eTypMJ
@@ -1373,4 +1375,7 @@ Public Enum eTpoh
     ' s15g002p: the other data version's names 002's ImportIneXmlEcosunPE branches on; its two callers (uPanelGridPe.8) pass these
     <System.ComponentModel.Browsable(False)> Prijemka_PE = zostatocnaPokladnica
     <System.ComponentModel.Browsable(False)> Faktura_FS = otocenaPokladnica
+    ' s15g002p: the other data version's movement kinds 002's uPanelPredkontacie shows the stock side only for
+    <System.ComponentModel.Browsable(False)> PP = 1180
+    <System.ComponentModel.Browsable(False)> ZrusenieOS = 1181
 End Enum

@@ -166,7 +166,7 @@ Public Class ImportIne_ZalvivelCsv
             If _excel IsNot Nothing AndAlso _excel.Path = ExcelCestaNazov Then Return _excel
             _excel = New Workbook
             AplikaciaWin.WaitCursorStart()
-            _excel.LoadDocument(ExcelCestaNazov, DocumentFormat.Xlsx)
+            _excel.LoadDocument(ExcelCestaNazov, Spreadsheet.DocumentFormat.Xlsx)
             AplikaciaWin.WaitCursorEnd()
 
             Return _excel
@@ -524,13 +524,13 @@ Public Class ImportIne_ZalvivelCsv
             ' removed, joined by a space. For example, "AB12";"XL" looks for "AB12 XL". The card
             ' must also be in the chosen warehouse, have type NedefinovanyKomis, and have a
             ' catalogue of character Katalogova.
-            jjKartaNazov = Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Nazov)} = ? and {NameOf(tKarta.Sklad)} = ? and {NameOf(tKarta.Typ)} = ? and {NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Charakter)} = ?", ChrTran(riadok.Split(";"c)(1), """", "") + " " + ChrTran(riadok.Split(";"c)(2), """", ""), jjSklad, eTypKarty.NedefinovanyKomis, eCharakterKarty.Katalogova))
+            jjKartaNazov = Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Nazov)} = ? and {NameOf(tKarta.Sklad)} = ? and {NameOf(tKarta.Typ)} = ? and {NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Charakter)} = ?", ChrTran(riadok.Split(";"c)(1), """", "") + " " + ChrTran(riadok.Split(";"c)(2), """", ""), jjSklad, eTypKarty.Komis, eCharakterKarty.Katalogova))
             If jjKartaNazov IsNot Nothing Then
             Else
                 ' With no exact match, any consignment card whose name starts with field 1 serves
                 ' as a template. Its catalogue prefix and prices are copied into the new catalogue
                 ' and card.
-                Dim jjKartaNazovMax As tKarta = Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"StartsWith({NameOf(tKarta.Nazov)},?) and {NameOf(tKarta.Sklad)} = ? and {NameOf(tKarta.Typ)} = ?", ChrTran(riadok.Split(";"c)(1), """", ""), jjSklad, eTypKarty.NedefinovanyKomis))
+                Dim jjKartaNazovMax As tKarta = Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"StartsWith({NameOf(tKarta.Nazov)},?) and {NameOf(tKarta.Sklad)} = ? and {NameOf(tKarta.Typ)} = ?", ChrTran(riadok.Split(";"c)(1), """", ""), jjSklad, eTypKarty.Komis))
 
                 ' Založenie karty Komisná
                 If jjKartaNazovMax IsNot Nothing Then
@@ -692,7 +692,7 @@ Public Class ImportIne_ZalvivelCsv
                 Dim jjKartaNazov3 As New tKartaKomis(jjUowOdFunkcie)
 
                 jjKartaNazov3.Katalog = c1
-                jjKartaNazov3.Typ = eTypKarty.NedefinovanyKomis
+                jjKartaNazov3.Typ = eTypKarty.Komis
                 ' The warehouse comes from the caller's session and must be loaded into this unit
                 ' of work before assignment.
                 jjKartaNazov3.Sklad = jjUowOdFunkcie.GetObjectByOid(Of tSklad)(jjsklad)
@@ -700,23 +700,23 @@ Public Class ImportIne_ZalvivelCsv
 
                 jjKartaNazov3.DphSadzba = jjUowOdFunkcie.FindObject(Of tDphSadzba)(CriteriaOperator.Parse(String.Format("{0} = ?", NameOf(tDphSadzba.Percento)), jjUowOdFunkcie.AplikaciaDataEcoSun.ZakladnaSadzbaDPH))
                 Dim cennikOK As Boolean = True
-                jjKartaNazov3.CenaBezDph1Neviazana = jjKartaNazov2.CenaBezDph1Neviazana
-                jjKartaNazov3.CenaBezDph2Neviazana = jjKartaNazov2.CenaBezDph2Neviazana
-                jjKartaNazov3.CenaBezDph3Neviazana = jjKartaNazov2.CenaBezDph3Neviazana
-                jjKartaNazov3.CenaBezDph4Neviazana = jjKartaNazov2.CenaBezDph4Neviazana
-                jjKartaNazov3.CenaBezDph5Neviazana = jjKartaNazov2.CenaBezDph5Neviazana
-                jjKartaNazov3.CenaBezDph6Neviazana = jjKartaNazov2.CenaBezDph6Neviazana
-                jjKartaNazov3.CenaBezDph7Neviazana = jjKartaNazov2.CenaBezDph7Neviazana
-                jjKartaNazov3.CenaBezDph8Neviazana = jjKartaNazov2.CenaBezDph8Neviazana
+                jjKartaNazov3.CenaBezDph1 = jjKartaNazov2.CenaBezDph1
+                jjKartaNazov3.CenaBezDph2 = jjKartaNazov2.CenaBezDph2
+                jjKartaNazov3.CenaBezDph3 = jjKartaNazov2.CenaBezDph3
+                jjKartaNazov3.CenaBezDph4 = jjKartaNazov2.CenaBezDph4
+                jjKartaNazov3.CenaBezDph5 = jjKartaNazov2.CenaBezDph5
+                jjKartaNazov3.CenaBezDph6 = jjKartaNazov2.CenaBezDph6
+                jjKartaNazov3.CenaBezDph7 = jjKartaNazov2.CenaBezDph7
+                jjKartaNazov3.CenaBezDph8 = jjKartaNazov2.CenaBezDph8
 
-                jjKartaNazov3.CenaDph1Neviazana = jjKartaNazov2.CenaDph1Neviazana
-                jjKartaNazov3.CenaDph2Neviazana = jjKartaNazov2.CenaDph2Neviazana
-                jjKartaNazov3.CenaDph3Neviazana = jjKartaNazov2.CenaDph3Neviazana
-                jjKartaNazov3.CenaDph4Neviazana = jjKartaNazov2.CenaDph4Neviazana
-                jjKartaNazov3.CenaDph5Neviazana = jjKartaNazov2.CenaDph5Neviazana
-                jjKartaNazov3.CenaDph6Neviazana = jjKartaNazov2.CenaDph6Neviazana
-                jjKartaNazov3.CenaDph7Neviazana = jjKartaNazov2.CenaDph7Neviazana
-                jjKartaNazov3.CenaDph8Neviazana = jjKartaNazov2.CenaDph8Neviazana
+                jjKartaNazov3.CenaDph1 = jjKartaNazov2.CenaDph1
+                jjKartaNazov3.CenaDph2 = jjKartaNazov2.CenaDph2
+                jjKartaNazov3.CenaDph3 = jjKartaNazov2.CenaDph3
+                jjKartaNazov3.CenaDph4 = jjKartaNazov2.CenaDph4
+                jjKartaNazov3.CenaDph5 = jjKartaNazov2.CenaDph5
+                jjKartaNazov3.CenaDph6 = jjKartaNazov2.CenaDph6
+                jjKartaNazov3.CenaDph7 = jjKartaNazov2.CenaDph7
+                jjKartaNazov3.CenaDph8 = jjKartaNazov2.CenaDph8
 
                 jjUowOdFunkcie.CommitChanges()
 
@@ -835,7 +835,7 @@ Public Class ImportIne_ZalvivelCsv
                     Dim jjKartaNazov3 As New tKartaKomis(UowKatalogKarta)
 
                     jjKartaNazov3.Katalog = jjKatalogNazov
-                    jjKartaNazov3.Typ = eTypKarty.NedefinovanyKomis
+                    jjKartaNazov3.Typ = eTypKarty.Komis
                     jjKartaNazov3.Sklad = UowKatalogKarta.GetObjectByOid(Of tSklad)(jjsklad)
 
                     jjKartaNazov3.DphSadzba = UowKatalogKarta.FindObject(Of tDphSadzba)(CriteriaOperator.Parse(String.Format("{0} = ?", NameOf(tDphSadzba.Percento)), UowKatalogKarta.AplikaciaDataEcoSun.ZakladnaSadzbaDPH))

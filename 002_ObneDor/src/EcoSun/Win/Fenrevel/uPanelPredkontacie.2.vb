@@ -144,7 +144,7 @@ Partial Public Class uPanelPredkontacie
             If EditPredkontacia IsNot Nothing Then
                 ' Unlike the refresh button, this passes False, so a template change never updates
                 ' the document accounting kind.
-                EditPolozka.DokladFS.PredKontaciaPolozky(EditPolozka, eKohoPredkontovat.Polozky_a_Karta, False)
+                EditPolozka.DokladFS.PredKontaciaPolozky(EditPolozka, eKohoPredkontovat.FADL, False)
             End If
 
         End If
@@ -190,7 +190,7 @@ Partial Public Class uPanelPredkontacie
 
         ' A line without a stock card counts as a service, so the stock side is hidden at the end
         ' of Init.
-        Dim TypKarty As eTypKarty = eTypKarty.ztSluzba
+        Dim TypKarty As eTypKarty = eTypKarty.Sluzba
         If EditPolozka.SkladKarta IsNot Nothing Then
             TypKarty = EditPolozka.SkladKarta?.Typ
         End If
@@ -222,7 +222,7 @@ Partial Public Class uPanelPredkontacie
 
 
         ' Last, so a service line hides the stock side whatever the movement type showed.
-        If TypKarty = eTypKarty.ztSluzba Then SkrySklad()
+        If TypKarty = eTypKarty.Sluzba Then SkrySklad()
 
     End Sub
 
@@ -354,7 +354,7 @@ Partial Public Class uPanelPredkontacie
 
 
     Private Sub btnObnovitPk_Click(sender As Object, e As EventArgs) Handles btnObnovitPk.Click
-        EditPolozka.DokladFS.PredKontaciaPolozky(EditPolozka, eKohoPredkontovat.Polozky_a_Karta, BCheckEditAktualizovatDruhUctDoklPodlaTypu.Checked)
+        EditPolozka.DokladFS.PredKontaciaPolozky(EditPolozka, eKohoPredkontovat.FADL, BCheckEditAktualizovatDruhUctDoklPodlaTypu.Checked)
     End Sub
 
     Private Sub btnKarta_Click(sender As Object, e As EventArgs) Handles btnKarta.Click
@@ -374,7 +374,7 @@ Partial Public Class uPanelPredkontacie
     Private Sub btnPkDoklad_Click(sender As Object, e As EventArgs) Handles btnPkDoklad.Click
         If Info.Yn("Predkontovaním dokladu sa prepíšu kontácie všetkých položiek.", "Pokračovať?") Then
             For Each pol As tPolFS In EditPolozka.DokladFS.Polozky
-                EditPolozka.DokladFS.PredKontaciaPolozky(pol, eKohoPredkontovat.Polozky_a_Karta, BCheckEditAktualizovatDruhUctDoklPodlaTypu.Checked)
+                EditPolozka.DokladFS.PredKontaciaPolozky(pol, eKohoPredkontovat.FADL, BCheckEditAktualizovatDruhUctDoklPodlaTypu.Checked)
 
             Next
         End If

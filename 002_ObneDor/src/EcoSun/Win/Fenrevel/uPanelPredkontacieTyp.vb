@@ -23,7 +23,7 @@ Public Class uPanelPredkontacieTyp
 
     Private Sub BarButtonItem1_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem1.ItemClick
         Fw.Win.AplikaciaWin.ProgressBarInit("Načítavam predkontácie", 100)
-        Data.DatoveFunkcieOasis.VytvorPredkontaciaOasisNovy(Me.oAplikaciaData)
+        DatoveFunkcieOasis.VytvorPredkontaciaOasisNovy(Me.oAplikaciaData)
         Fw.Win.AplikaciaWin.ProgressBarClose()
 
         ' Reload only after the progress bar closes, so the grid shows the newly generated

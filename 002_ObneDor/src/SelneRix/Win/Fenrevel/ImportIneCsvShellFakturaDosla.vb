@@ -48,13 +48,13 @@ Public Class ImportIneCsvShellFakturaDosla
         Dim cMojeDokladyCrit As String = "TypPohybu.Kod = 100"
         ' Only document types with TypPohybu.Kod 100 are offered.
         Dim lDokladTyp As Fw.Data.XPCollectionSun = New Fw.Data.XPCollectionSun(Uow, GetType(ObneDor.EcoSun.Data.tDokladTyp), DevExpress.Data.Filtering.CriteriaOperator.Parse(cMojeDokladyCrit))
-        Fw.Win.SpolFun.BindXpoLookup(BLookUpEditTypDokladu, propertyNameCode:="Kod", xpoCollectionSource:=lDokladTyp, propertyNameID:="Oid", columnsToDisplay:={"Kod", "Nazov"})
+        Fw.Win.SpolFun.BindXpoLookup(BLookUpEditTypDokladu, "Kod", lDokladTyp, "Oid", {"Kod", "Nazov"})
 
         'BLookUpEditDodavatel
         Dim lcrit As String = "Neplatny = False"
         ' Suppliers are limited to organizations not flagged Neplatny.
         Dim lSklCollection As Fw.Data.XPCollectionSun = New Fw.Data.XPCollectionSun(Uow, GetType(ObneDor.EcoSun.Data.tOrganizacia), DevExpress.Data.Filtering.CriteriaOperator.Parse(lcrit))
-        Fw.Win.SpolFun.BindXpoLookup(BLookUpEditDodavatel, propertyNameCode:="Nazov", xpoCollectionSource:=lSklCollection, propertyNameID:="Oid", columnsToDisplay:={"ICO", "Nazov"})
+        Fw.Win.SpolFun.BindXpoLookup(BLookUpEditDodavatel, "Nazov", lSklCollection, "Oid", {"ICO", "Nazov"})
     End Sub
     Private Function Validator() As Boolean
         If BButtonEditAdresar.Text.IsEmpty Then
@@ -188,7 +188,7 @@ Public Class ImportIneCsvShellFakturaDosla
         End If
 
         ' Roztriedenie dat a vytvaranie objektov FA.
-        Fw.Win.AplikaciaWin.AktualizujProgress(pSubor.FullName, String.Empty, lPocetRiadkov.ToString, nProgres:=-1, zobrazProgBar:=True, zobrazCancelButton:=False)
+        Fw.Win.AplikaciaWin.AktualizujProgress(pSubor.FullName, String.Empty, lPocetRiadkov.ToString, infoValue:=-1, Cancel:=False)
 
         Dim Uow As New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(AplikaciaData)
         Dim Hlavicka As ObneDor.EcoSun.Data.tDokladPE = Nothing
@@ -220,9 +220,9 @@ Public Class ImportIneCsvShellFakturaDosla
                                                    lCisloRiadku,
                                                    lPocetRiadkov,
                                                    lRiadok.Split(";")(44),
-                                                   lRiadok.Split(";")(16)), nProgres:=lCisloRiadku,
-                                                   zobrazProgBar:=False,
-                                                   zobrazCancelButton:=False)
+                                                   lRiadok.Split(";")(16)), String.Empty, String.Empty, lCisloRiadku,
+                                                   Cancel:=False,
+                                                   Progress2:=False)
 
             If lRiadok.Split(";")(0).Contains("Typ") Or lRiadok.Split(";")(44) = "" Then Continue For
             pomriadok = lRiadok
@@ -349,12 +349,12 @@ Public Class ImportIneCsvShellFakturaDosla
             Return False
         End If
 
-        Fw.Win.AplikaciaWin.AktualizujProgress(pSubor.FullName, String.Empty, lPocetRiadkov.ToString, nProgres:=-1, zobrazProgBar:=True, zobrazCancelButton:=False)
+        Fw.Win.AplikaciaWin.AktualizujProgress(pSubor.FullName, String.Empty, lPocetRiadkov.ToString, infoValue:=-1, Cancel:=False)
         For lCisloRiadku = 1 To ws.SelectedCell.CurrentRegion.RowCount - 1
             'aktulizacia progresu
             Fw.Win.AplikaciaWin.AktualizujProgress(String.Format("SHELL {0}/{1}: {2} {3}  ", lCisloRiadku, lPocetRiadkov,
                 ws.GetCellValue(44, lCisloRiadku).TextValue,
-                ws.GetCellValue(16, lCisloRiadku).TextValue), nProgres:=lCisloRiadku, zobrazProgBar:=False, zobrazCancelButton:=False)
+                ws.GetCellValue(16, lCisloRiadku).TextValue), String.Empty, String.Empty, lCisloRiadku, Cancel:=False)
 
             Pol = VytvorPolozkuXLSX(mySession, ws, mydok, "PHM", dPHMcastka, lCisloRiadku)
             If Pol IsNot Nothing Then mydok.Polozky.Add(Pol)
@@ -452,12 +452,12 @@ Public Class ImportIneCsvShellFakturaDosla
         Dim dPHMcastka As Decimal = 0
         Dim CelkovySumDPH As String = ""
 
-        Fw.Win.AplikaciaWin.AktualizujProgress(pSubor.FullName, String.Empty, lPocetRiadkov.ToString, nProgres:=-1, zobrazProgBar:=True, zobrazCancelButton:=False)
+        Fw.Win.AplikaciaWin.AktualizujProgress(pSubor.FullName, String.Empty, lPocetRiadkov.ToString, infoValue:=-1, Cancel:=False)
         For lCisloRiadku = 1 To ws.SelectedCell.CurrentRegion.RowCount - 1
             'aktulizacia progresu
             Fw.Win.AplikaciaWin.AktualizujProgress(String.Format("SHELL {0}/{1}: {2} {3}  ", lCisloRiadku, lPocetRiadkov,
                 ws.GetCellValue(39, lCisloRiadku).TextValue,
-                ws.GetCellValue(16, lCisloRiadku).TextValue), nProgres:=lCisloRiadku, zobrazProgBar:=False, zobrazCancelButton:=False)
+                ws.GetCellValue(16, lCisloRiadku).TextValue), String.Empty, String.Empty, lCisloRiadku, Cancel:=False)
 
             ' Rows are grouped by the document number in column 39. A new document starts whenever
             ' that value differs from the previous row's, so the rows of one document should be
@@ -1113,7 +1113,7 @@ Public Class ImportIneCsvShellFakturaDosla
             End If
 
             Karta = New ObneDor.EcoSun.Data.tKartaSkladova(dbUow)
-            Karta.Typ = SelneRix.Data.eTypKarty.Nezaradene
+            Karta.Typ = EcoSun.Data.eTypKarty.Nezaradene
             Karta.Katalog = KatalogoveCisloKatalog
             ' The warehouse is reloaded into dbUow because XPO objects cannot be referenced across
             ' sessions. For the same reason, the card is returned through the caller's unit of
