@@ -1,5 +1,5 @@
 // Stands in for more of the suite's spreadsheet document API (DevExpress.Spreadsheet) as 002's ImportIne_OrionSSCC
-// reads a sheet: Workbook.Path and LoadDocument(path, format), a range's cell by (row, column) relative to its
+// reads a sheet: Workbook.Path and LoadDocument(path, format) (cells attached as the control does), a range's cell by (row, column) relative to its
 // top-left cell, and a row's cell by column index.
 namespace DevExpress.Spreadsheet
 {
@@ -7,7 +7,7 @@ namespace DevExpress.Spreadsheet
     {
         /// <summary>The file the workbook was loaded from.</summary>
         public string Path { get; private set; }
-        public void LoadDocument(string path, DocumentFormat format) => LoadDocument(path);
+        public void LoadDocument(string path, DocumentFormat format) { LoadDocument(path); AttachCells(); }
     }
 
     public partial class CellRange
