@@ -21,6 +21,8 @@ Public Enum GridStatusBar
     ' g002e: 002's GridInventurneDoklady ("nothing"), uPanelDvaGridyParametre ("no")
     Nic = Moznosti.Skryt
     No = Moznosti.Skryt
+    ' s15g002q: 002's GridVyberPolzDokl designer ("no bar")
+    iNic = Moznosti.Skryt
     ' s13g002f: 002's GridODPFV designer names the shown bar so
     ObjektoveUdajeOblast = Moznosti.Zobrazit
 End Enum

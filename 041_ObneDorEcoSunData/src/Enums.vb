@@ -535,6 +535,10 @@ Public Enum EnumPrevzatieTovaru
     <System.ComponentModel.Description("Odberateľ do krajiny EU")> OdberatelDoEU = 2
     <System.ComponentModel.Description("Dodávateľ do krajiny mimo EU")> DodavatelMimoEU = 3
     <System.ComponentModel.Description("Odberateľ do krajiny mimo EU")> OdberatelMimoEU = 4
+    ' s15g002q: the other version's hand-over of the goods (002 EditPrepravne: taken over from / handed to the customer, handed to the customer's carrier)
+    <System.ComponentModel.Browsable(False)> EtPrevzatTovar_Zakaznika = 5
+    <System.ComponentModel.Browsable(False)> EtPredalTovar_Zakaznikovi = 6
+    <System.ComponentModel.Browsable(False)> EtPredalTovar_OdberatelovhoPrepravcovi = 7
 End Enum
 
 ''' <summary>

@@ -1225,6 +1225,9 @@ Public Enum eTypMJ
     <System.ComponentModel.Browsable(False)> nieje = 14
     ' s14g002l: the other data version's fixed unit (002 SpolfunOasis compares its Cena_mj)
     <System.ComponentModel.Browsable(False)> Fixna = 15
+    ' s15g002q: the other version's production unit and its conversion to the receipt unit (002 EditPolVIZamena)
+    <System.ComponentModel.Browsable(False)> VyrMJ = 16
+    <System.ComponentModel.Browsable(False)> PrevodVyrMJNaPrijmMJ = 17
 End Enum
 
 Public Enum eTypMJPV
@@ -1358,6 +1361,25 @@ Public Enum eTpoh
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("obNakup")> obNakup = 936
     ' s13g021c: the closing-balance row of the stock movements list (021 PohybyZaSkladyHelper; its opening row is PS)
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("PoK")> PoK = 937
+    ' s15g002q: the other version's shop movement kinds (002 uPanelGridHromadZmenaMnozstvo captions, EditVyrobneCisla issues R007/V001/VaMP)
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("PouzitDodanyTovar")> PouzitDodanyTovar = 938
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("PouzitDodanyTovarRychlyPrijem")> PouzitDodanyTovarRychlyPrijem = 939
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("ReklamaciaRucneDodaneOdoslanie")> ReklamaciaRucneDodaneOdoslanie = 940
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("InventurnaKontrola")> InventurnaKontrola = 941
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("ObjednavateMnozstvoPrijem")> ObjednavateMnozstvoPrijem = 942
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("ObjednavateMnozstvoVydaj")> ObjednavateMnozstvoVydaj = 943
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("PrijatiePraznychSchranok")> PrijatiePraznychSchranok = 944
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("OdoslanieNaPrecistenie")> OdoslanieNaPrecistenie = 945
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("OdoslanieNaPrekategorizovanie")> OdoslanieNaPrekategorizovanie = 946
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("OdoslanieNaOprav")> OdoslanieNaOprav = 947
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("OdoslanieNaReklamaciu")> OdoslanieNaReklamaciu = 948
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("VrateniePraznychSchranok")> VrateniePraznychSchranok = 949
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("VratenePrecistene")> VratenePrecistene = 950
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("VratenePrekategorizovane")> VratenePrekategorizovane = 951
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("VrateniePoOprave")> VrateniePoOprave = 952
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("R007")> R007 = 953
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("V001")> V001 = 954
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("VaMP")> VaMP = 955
     ' s14g002j: row kinds of the other data version 002's card movement panels (uPanelKartaPohybyZaSklady*) shade
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Prevod")> Prevod = 950
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("Predaj")> Predaj = 951

@@ -214,7 +214,7 @@ Public Class EditPrepravne
     Private Sub OnTlacitClicked(sender As Object, e As EventArgs) Handles cmdTlacimTlacakom.Click
         ' Nothing is committed or printed unless Save succeeds. The commit runs before the print
         ' call.
-        If Save() Then
+        If Save(SavedType.SaveOnly) Then
             CType(Me.Doklad.Uow, UnitOfWorkSun).CommitChanges()
             'Tlac
             Dim ParamTlackoviny As New paramPreTlacak()

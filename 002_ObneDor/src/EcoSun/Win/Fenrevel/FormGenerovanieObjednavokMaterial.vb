@@ -65,7 +65,7 @@ Public Class FormGenerovanieObjednavokMaterial
     Private Sub InitProperties()
         ' Only valid document types with the production movement type are offered. An empty value
         ' means the supplier's type is used.
-        SpolFun.BindXpoLookupViewGuid(BLookUpEditTypOV, "KodNazov", DataSpolFun.GetView(Of tDokladTyp)(Uow, CriteriaOperator.Parse("TypPohybu.Tpoh=? and (isnull(Neplatny) OR Neplatny = False)", eTpoh.Vyroba), Nothing), "TypDokladuOV", {"KodNazov"}, Nothing, 0, -1)
+        SpolFun.BindXpoLookupViewGuid(BLookUpEditTypOV, "KodNazov", DataSpolFun.GetView(Of tDokladTyp)(Uow, CriteriaOperator.Parse("TypPohybu.Tpoh=? and (isnull(Neplatny) OR Neplatny = False)", eTpoh.eVyroba), Nothing), "TypDokladuOV", {"KodNazov"}, Nothing, 0, -1)
     End Sub
 
     Private Sub NaplnZoznam()
@@ -210,7 +210,7 @@ Public Class FormGenerovanieObjednavokMaterial
                     DokladPOL.MJ = polozka.Karta.MjPreObjednavky.MJ
                     DokladPOL.MJPV = polozka.Karta.MjPreObjednavky
                     ' Only a multiple-type unit gets a package count from the quantity.
-                    If DokladPOL.MJPV.Typ = eTypMJ.nasobny Then
+                    If DokladPOL.MJPV.Typ = eTypMJ.Balenie Then
                         DokladPOL.Balenie = DokladPOL.MJPV.PrepocetMJ(polozka.Kusy, True)
                     End If
                     DokladPOL.PrepocetMJ(False)

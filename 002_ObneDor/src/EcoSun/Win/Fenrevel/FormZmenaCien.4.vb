@@ -12,7 +12,6 @@ Partial Public Class FormZmenaCien
     Inherits ObneDor.Fw.Win.bXtraForm
 
 
-    Private Property uPrehladavacKarta As PrehladavaniePanelGridu_tKartaSkladova
 
 
 #Region "Priraz podla tovaroveho katalogu "

@@ -204,7 +204,7 @@ Public Class GridHromadZmenaMnozstvo
     ''' Only tPolFS items of type SumarnaFALP count as summary items.
     ''' </summary>
     Public Function JeSumarnaPolozka(polozka As tPol) As Boolean
-        If TypeOf polozka Is tPolFS AndAlso DirectCast(polozka, tPolFS).TypZbernejPolozky = eTypZbernaPolozka.SumarnaFALP Then
+        If TypeOf polozka Is tPolFS AndAlso DirectCast(polozka, tPolFS).TypZbernejPolozky = eTypZbernaPolozka.SumarnaPolozka Then
             Return True
         End If
         Return False

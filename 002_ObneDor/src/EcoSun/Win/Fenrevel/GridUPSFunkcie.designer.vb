@@ -62,7 +62,7 @@ Partial Class GridUPSFunkcie
         Me.PanelGridUPSFunkcie.filteringUIContext = Nothing
         Me.PanelGridUPSFunkcie.FormatColumnsDict = Nothing
         Me.PanelGridUPSFunkcie.GridID = Nothing
-        Me.PanelGridUPSFunkcie.GridStatusBar = ObneDor.Fw.Win.FormPomocSchema.GridStatusBars.[Default]
+        Me.PanelGridUPSFunkcie.GridStatusBar = ObneDor.Fw.Win.GridStatusBar.[Default]
         Me.PanelGridUPSFunkcie.IsLinqDatasource = False
         Me.PanelGridUPSFunkcie.jePrezeraciMod = False
         Me.PanelGridUPSFunkcie.LinqIFSource = Nothing

@@ -46,9 +46,9 @@ Public Class GridVyrobnychCisel
         If KatalogAleboKarta Is Nothing Then
             ' Reached by both shorter constructors, which never set KatalogAleboKarta, and by
             ' passing Nothing to the third one.
-            UPanelGridVyrobneCisla.RezimGriduVyrCis = uPanelGridVyrobneCislaSumar.eRezimGriduVyrCis.VytvaracCeleho
+            UPanelGridVyrobneCisla.RezimGriduVyrCis = uPanelGridVyrobneCislaSumar.eRezimGriduVyrCis.All
         Else
-            UPanelGridVyrobneCisla.RezimGriduVyrCis = uPanelGridVyrobneCislaSumar.eRezimGriduVyrCis.Pohlad
+            UPanelGridVyrobneCisla.RezimGriduVyrCis = uPanelGridVyrobneCislaSumar.eRezimGriduVyrCis.Parent
         End If
 
 

@@ -413,12 +413,12 @@ Public Class OpravaDuplKariet
             pocc = 0
             Dim kod As String
 
-            Dim lKarta = (From lqkarta In New XPQuery(Of tKarta)(uow) Group lqkarta By _
+            Dim lKartaSkup = (From lqkarta In New XPQuery(Of tKarta)(uow) Group lqkarta By _
                  Cislo = lqkarta.Katalog.Cislo, Sklad = lqkarta.Sklad Into skup = Group Select Cislo, Sklad, Pocet = skup.Count()).ToList
 
             Dim ldsklad As XPCollection(Of tKarta) = New XPCollection(Of tKarta)(PersistentCriteriaEvaluationBehavior.BeforeTransaction, uow, Nothing, True)
 
-            Dim ldduplicity = lKarta.Where(Function(x) x.Pocet > 1)
+            Dim ldduplicity = lKartaSkup.Where(Function(x) x.Pocet > 1)
             Dim ldcount = ldduplicity.Count
 
             RaiseEvent Priebeh("Hladam duplicity", String.Empty, ldcount.ToString, -1, True, False)

@@ -65,7 +65,7 @@ Public Class TlacakUPS
     Public Overrides Sub ChcemPridatVlastne()
 
         ' Only the TlacakVlastne state adds a custom layout.
-        If oTlacakTree.TypStav = TlacakVlastne Then
+        If oTlacakTree.TypStav = eTypStav.MaVlastne Then
 
             Select Case oTlacakTree.ParentIndex
                 Case 601

@@ -89,8 +89,8 @@ Partial Class uPanelGridKartaPohyby
     End Sub
     Public Sub ZvyraznitPrijem()
 
-        Dim textFormat As String = String.Format("[{0}]<>0", ColumnProperty(Of DokladStatistikaPolozka)(Function(x) x.Prijem_mj))
-        Dim col As GridColumn = GridView.Columns(ColumnProperty(Of DokladStatistikaPolozka)(Function(x) x.Prijem_mj))
+        Dim textFormat As String = String.Format("[{0}]<>0", NameOf(tPolFS.Prijem_mj))
+        Dim col As GridColumn = GridView.Columns(NameOf(tPolFS.Prijem_mj))
 
         ' Reusing a matching condition keeps repeated calls from adding duplicates.
         Dim FormatCondition As StyleFormatCondition = UzJeConditionExpresion(textFormat, col)
@@ -103,7 +103,7 @@ Partial Class uPanelGridKartaPohyby
             FormatCondition.Appearance.ForeColor = Konstanty.ColorPrijmu
             FormatCondition.Appearance.Options.UseForeColor = True
             FormatCondition.Condition = DevExpress.XtraGrid.FormatConditionEnum.Expression
-            FormatCondition.Expression = String.Format("[{0}]<>0", ColumnProperty(Of DokladStatistikaPolozka)(Function(x) x.Prijem_mj))
+            FormatCondition.Expression = String.Format("[{0}]<>0", NameOf(tPolFS.Prijem_mj))
             GridView.FormatConditions.Add(FormatCondition)
         End If
     End Sub
@@ -113,7 +113,7 @@ Partial Class uPanelGridKartaPohyby
         If e.Column.FieldName.ToLower.Contains("cena") Or e.Column.FieldName.ToLower.Contains("spolu") Then
             ' Cells are masked only on rows with nonzero Prijem, and only for users denied
             ' VidietMarzu.
-            If CType(GridView.GetListSourceRowCellValue(e.ListSourceRowIndex, NameOf(DokladStatistikaPolozka.Prijem)), Decimal) = 0 Then
+            If CType(GridView.GetListSourceRowCellValue(e.ListSourceRowIndex, NameOf(tPolFS.Prijem)), Decimal) = 0 Then
                 'V príjmovej polužke neupravuj
             Else
                 If oAplikaciaData.AktualnyUzivatel.Pristup("VidietMarzu") = ePristup.Nepovoleny Then
@@ -141,7 +141,7 @@ Partial Class uPanelGridKartaPohyby
             If check = False Then
                 ' Unchecked keeps only rows whose DokladFS.DL equals True; checked clears the
                 ' criteria so non-stock documents appear too.
-                CriteriaVyber = CriteriaOperator.Parse(String.Format("{0}.{1}=?", NameOf(tUcetnyDoklad.DokladFS), NameOf(tDokladFS.DL)), True)
+                CriteriaVyber = CriteriaOperator.Parse(String.Format("{0}.{1}=?", NameOf(tPolFS.DokladFS), NameOf(tDokladFS.DL)), True)
             Else
                 CriteriaVyber = Nothing
             End If

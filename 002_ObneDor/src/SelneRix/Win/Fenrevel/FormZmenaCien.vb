@@ -183,14 +183,6 @@ Partial Public Class FormZmenaCien
         ''' <summary>
         ''' Applies the chosen price changes to each card or catalogue row the search visits.
         ''' </summary>
-        Protected Const CENA_DPH As String = "CenaDph"
-        Protected Const CENA_BEZ_DPH As String = "CenaBezDph"
-        Protected Const CENA_DPH_NAKUP As String = "CenaNakupSDph"
-        Protected Const CENA_BEZ_DPH_NAKUP As String = "CenaNakupBezDph"
-        Protected Const CENA_DPH_NAKUP_S_ON As String = "CenaNakupSDphOn"
-        Protected Const CENA_BEZ_DPH_NAKUP_S_ON As String = "CenaNakupBezDphOn"
-        Protected Const NEV As String = "Neviazana"
-        Protected Const PLATNOST_CENY As String = "PlatnostCeny"
 
         Protected layoutControl As bLayoutControl
         Private _tovaroveSkupiny As String
