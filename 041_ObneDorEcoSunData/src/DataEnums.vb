@@ -518,6 +518,8 @@ Public Enum eCenoveHladiny
     <Browsable(False)> <Description("Maloobchodná")> MaloobchodnU = 64
     ' s13g021c: the comparative price the labels (021 tParEtikety) default to
     <Browsable(False)> <Description("Porovnávacia cena")> Porovnavacia = 65
+    ' s15g002q: the other version's average price as a markup source (002 EditPredajneCeny reads the catalogue's CenaPriem12)
+    <Browsable(False)> <Description("Priemerná cena")> Priemerna = 66
 End Enum
 
 Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu

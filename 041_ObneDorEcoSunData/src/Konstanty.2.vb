@@ -1228,6 +1228,8 @@ Public Enum eTypMJ
     ' s15g002q: the other version's production unit and its conversion to the receipt unit (002 EditPolVIZamena)
     <System.ComponentModel.Browsable(False)> VyrMJ = 16
     <System.ComponentModel.Browsable(False)> PrevodVyrMJNaPrijmMJ = 17
+    ' s15g002q: the other version's decimal-row unit (002 EditPolVIPozicieSarze keeps its counter quantity read-only)
+    <System.ComponentModel.Browsable(False)> Radadecimalna = 18
 End Enum
 
 Public Enum eTypMJPV

@@ -80,7 +80,7 @@ Public Class EditPolVIPozicieSarze
         ' A new item starts with a basic quantity of 1 and an empty unit label.
         If Me.EditMod = EditMod.Novy Then
             lblMJ1.Text = ""
-            EditPolozka.PrijemProti = 1
+            EditPolozkaFS.PrijemProti = 1
         End If
 
         Dim xpcSklady As New XPCollectionSun(Me.EditUnitOfWork, GetType(ObneDor.EcoSun.Data.tSklad))
@@ -137,7 +137,7 @@ Public Class EditPolVIPozicieSarze
             For Each mjPolozka In list
                 If DataSpolFun.MaHodnotu(Me.BLookUpEditMJ1.EditValue) Then
                     If DirectCast(Me.BLookUpEditMJ1.EditValue, tMJ).Oid = mjPolozka.MJ?.Oid Then
-                        Me.EditPolozka.MJPVProti = mjPolozka.MJpv
+                        Me.EditPolozkaFS.MJPVProti = mjPolozka.MJpv
                     End If
                 End If
             Next
@@ -147,7 +147,7 @@ Public Class EditPolVIPozicieSarze
                     ' non-empty list takes the first entry.
                     If Not DataSpolFun.MaHodnotu(Me.BLookUpEditMJ1.EditValue) Then
                         Me.BLookUpEditMJ1.EditValue = list(0).MJ
-                        Me.EditPolozka.MJPVProti = list(0).MJpv
+                        Me.EditPolozkaFS.MJPVProti = list(0).MJpv
                     End If
                 End If
             End If
@@ -157,20 +157,20 @@ Public Class EditPolVIPozicieSarze
     Private Sub NastavMJVisibilityProti()
         ' With no unit the alternative quantity is hidden. With Ostatne it is shown, but editable
         ' only when ZadavatObeMJ is set.
-        If Me.EditPolozka?.MJPVProti Is Nothing OrElse Me.EditPolozka?.MJPVProti.Typ = eTypMJ.Ostatne Then
+        If Me.EditPolozkaFS?.MJPVProti Is Nothing OrElse Me.EditPolozkaFS?.MJPVProti.Typ = eTypMJ.Ostatna Then
 
             If layEditKusyMJ1 IsNot Nothing Then
 
-                If Me.EditPolozka?.MJPVProti Is Nothing Then
+                If Me.EditPolozkaFS?.MJPVProti Is Nothing Then
                     Me.layEditKusyMJ1.ContentVisible = False
                     Me.lblMJ1.Text = ""
                 Else
                     Me.layEditKusyMJ1.ContentVisible = True
 
                     Me.BCalcEditKusyMJ1.Enabled = False
-                    If Me.EditPolozka?.MJPVProti.ZadavatObeMJ Then Me.BCalcEditKusyMJ1.Enabled = True
+                    If Me.EditPolozkaFS?.MJPVProti.ZadavatObeMJ Then Me.BCalcEditKusyMJ1.Enabled = True
 
-                    Me.lblMJ1.Text = $"{Me.EditPolozka.SkladKartaProti.Katalog.MJ.Kod}"
+                    Me.lblMJ1.Text = $"{Me.EditPolozkaFS.SkladKartaProti.Katalog.MJ.Kod}"
 
                 End If
 
@@ -180,9 +180,9 @@ Public Class EditPolVIPozicieSarze
             Me.layEditKusyMJ1.ContentVisible = True
 
             ' A Radadecimalna unit makes the alternative quantity read-only.
-            Me.BCalcEditKusyMJ1.Enabled = Not (Me.EditPolozka.MJPVProti.Typ = eTypMJ.Radadecimalna)
+            Me.BCalcEditKusyMJ1.Enabled = Not (Me.EditPolozkaFS.MJPVProti.Typ = eTypMJ.Radadecimalna)
 
-            Me.lblMJ1.Text = $"{Me.EditPolozka.SkladKartaProti.Katalog.MJ.Kod}"
+            Me.lblMJ1.Text = $"{Me.EditPolozkaFS.SkladKartaProti.Katalog.MJ.Kod}"
 
         End If
 
@@ -204,12 +204,12 @@ Public Class EditPolVIPozicieSarze
         ' Pending edits in the bound controls are committed first, so PrijemProti read below holds
         ' the value just typed.
         BindingContext.Item(EditCollection).EndCurrentEdit()
-        If EditPolozka.MJPVProti IsNot Nothing Then
-            EditPolozka.Prijem_mjProti = EditPolozka.MJPVProti.PrepocitajMJ(EditPolozka.PrijemProti, False)
+        If EditPolozkaFS.MJPVProti IsNot Nothing Then
+            EditPolozkaFS.Prijem_mjProti = EditPolozkaFS.MJPVProti.PrepocitajMJ(EditPolozkaFS.PrijemProti, False)
         Else
             ' With no unit conversion the alternative quantity equals the basic one; for example,
             ' 5 stays 5.
-            EditPolozka.Prijem_mjProti = EditPolozka.PrijemProti
+            EditPolozkaFS.Prijem_mjProti = EditPolozkaFS.PrijemProti
         End If
 
     End Sub
@@ -218,7 +218,7 @@ Public Class EditPolVIPozicieSarze
         Get
 
             ' Returns Nothing if the item, card or catalogue is missing.
-            Return EditPolozka?.SkladKartaProti?.Katalog?.PrijmoveMJ
+            Return EditPolozkaFS?.SkladKartaProti?.Katalog?.PrijmoveMJ
         End Get
     End Property
 
@@ -241,7 +241,7 @@ Public Class EditPolVIPozicieSarze
         Hladanie3 = AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.HladanieOdbyt3
         Hladanie4 = AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.HladanieOdbyt4
         Hladanie5 = AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.HladanieOdbyt5
-        HladanieNastavenieOdkaz = tUzivatelOasis.eHladanieLayout.HladanieOdbyt
+        HladanieNastavenieOdkaz = eHladanieOdkaz.Odbyt
         HladanieLayout = "Odbyt"
         Agenda = "VI"
 

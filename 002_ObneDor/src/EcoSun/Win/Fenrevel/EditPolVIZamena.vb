@@ -88,7 +88,7 @@ Public Class EditPolVIZamena
         End If
 
         Dim mXpcSklady As ObneDor.Fw.Data.XPCollectionSun = New ObneDor.Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(tSklad))
-        BindXpoLookup(BLookUpEditXpcSklad2, "CisloNazov", mXpcSklady, "", {"Cislo", "Nazov"}, Nothing, 0)
+        SpolFun.BindXpoLookup(BLookUpEditXpcSklad2, "CisloNazov", mXpcSklady, "", {"Cislo", "Nazov"}, Nothing, 0)
 
         ' For a transfer the counterpart warehouse is the document's Protisklad and cannot be
         ' changed.

@@ -94,10 +94,10 @@ Public Class EditPredajneCeny
         ' Only the price that drives the list type can be edited. The derived one is locked and
         ' skipped by Tab.
         Select Case Cennik.Charakter
-            Case tCennik.eCharakterCennika.predajny
+            Case tCennik.eCharakterCennika.Maloobchodný
                 BCalcEditCenaBezDph.ReadOnly = True
                 BCalcEditCenaBezDph.TabStop = False
-            Case tCennik.eCharakterCennika.nakupny
+            Case tCennik.eCharakterCennika.Veľkoobchodný
                 BCalcEditCenaSDph.ReadOnly = True
                 BCalcEditCenaSDph.TabStop = False
         End Select
@@ -115,7 +115,7 @@ Public Class EditPredajneCeny
         Dim lMemberCelaSDph As String
         ' Level ceny1nazeme is treated as level 1. Any other value is used as the level number
         ' itself.
-        Dim lPriradenaHladina As Integer = If(Cennik.PlatiPreCenu = tCennik.eHladina.ceny1nazeme, 1, Cennik.PlatiPreCenu)
+        Dim lPriradenaHladina As Integer = If(Cennik.PlatiPreCenu = tCennik.eHladina.Vsetky, 1, Cennik.PlatiPreCenu)
         Dim lJePrimaCena As eCenoveHladiny
 
         'Vyberiem prihodnu prirazku
@@ -133,34 +133,34 @@ Public Class EditPredajneCeny
         End Select
 
         Select Case lJePrimaCena
-            Case eCenoveHladiny._1
+            Case eCenoveHladiny.Cena_1
                 lMemberCelaBez = String.Format("CenaBezDph1{0}", lNeviazana)
                 lMemberCelaSDph = String.Format("CenaDph1{0}", lNeviazana)
-            Case eCenoveHladiny._2
+            Case eCenoveHladiny.Cena_2
                 lMemberCelaBez = String.Format("CenaBezDph2{0}", lNeviazana)
                 lMemberCelaSDph = String.Format("CenaDph2{0}", lNeviazana)
-            Case eCenoveHladiny._3
+            Case eCenoveHladiny.Cena_3
                 lMemberCelaBez = String.Format("CenaBezDph3{0}", lNeviazana)
                 lMemberCelaSDph = String.Format("CenaDph3{0}", lNeviazana)
-            Case eCenoveHladiny._4
+            Case eCenoveHladiny.Cena_4
                 lMemberCelaBez = String.Format("CenaBezDph4{0}", lNeviazana)
                 lMemberCelaSDph = String.Format("CenaDph4{0}", lNeviazana)
-            Case eCenoveHladiny._5
+            Case eCenoveHladiny.Cena_5
                 lMemberCelaBez = String.Format("CenaBezDph5{0}", lNeviazana)
                 lMemberCelaSDph = String.Format("CenaDph5{0}", lNeviazana)
-            Case eCenoveHladiny._6
+            Case eCenoveHladiny.Cena_6
                 lMemberCelaBez = String.Format("CenaBezDph6{0}", lNeviazana)
                 lMemberCelaSDph = String.Format("CenaDph6{0}", lNeviazana)
-            Case eCenoveHladiny._7
+            Case eCenoveHladiny.Cena_7
                 lMemberCelaBez = String.Format("CenaBezDph7{0}", lNeviazana)
                 lMemberCelaSDph = String.Format("CenaDph7{0}", lNeviazana)
-            Case eCenoveHladiny._8
+            Case eCenoveHladiny.Cena_8
                 lMemberCelaBez = String.Format("CenaBezDph8{0}", lNeviazana)
                 lMemberCelaSDph = String.Format("CenaDph8{0}", lNeviazana)
-            Case eCenoveHladiny.N_A
+            Case eCenoveHladiny.Nákupná_cena
                 lMemberCelaBez = String.Format("CenaNakupBezDph{0}", lNeviazana)
                 lMemberCelaSDph = String.Format("CenaNakupSDph{0}", lNeviazana)
-            Case eCenoveHladiny.Oasisova
+            Case eCenoveHladiny.Nákupná_cena_s_ON
                 lMemberCelaBez = String.Format("CenaNakupBezDphOn{0}", lNeviazana)
                 lMemberCelaSDph = String.Format("CenaNakupSDphOn{0}", lNeviazana)
             Case eCenoveHladiny.Priemerna
@@ -179,7 +179,7 @@ Public Class EditPredajneCeny
         _KartaCenaDPH = GetMemberCena(EditObject, String.Format("{0}{1}", lKatalog, lMemberCelaSDph))
         _KartaSadzbaDPH = PanelCeny.SadzbaDPH
 
-        If lJePrimaCena = eCenoveHladiny.Priemerna AndAlso Cennik.Charakter = tCennik.eCharakterCennika.predajny Then
+        If lJePrimaCena = eCenoveHladiny.Priemerna AndAlso Cennik.Charakter = tCennik.eCharakterCennika.Maloobchodný Then
             ' The average price uses one member for both net and gross, so for a sales list the
             ' gross is rebuilt from the net. Example: 10 at 20 % VAT gives 12.
             _KartaCenaDPH = _KartaCenaBez * ((_KartaSadzbaDPH.Percento / 100) + 1)
@@ -223,10 +223,10 @@ Public Class EditPredajneCeny
         Dim lCenaBez As Decimal = KartaCenaBez
 
         Select Case Cennik.Charakter
-            Case tCennik.eCharakterCennika.predajny
+            Case tCennik.eCharakterCennika.Maloobchodný
                 ' A zero price on the list item counts as unset, so the card price is kept.
                 If CennikPolozka.CenaDph <> 0 Then lCenaDph = CennikPolozka.CenaDph
-            Case tCennik.eCharakterCennika.nakupny
+            Case tCennik.eCharakterCennika.Veľkoobchodný
                 If CennikPolozka.CenaBezDph <> 0 Then lCenaBez = CennikPolozka.CenaBezDph
             Case Else
         End Select
@@ -246,10 +246,10 @@ Public Class EditPredajneCeny
         Dim lCenaStara As Decimal
 
         Select Case Cennik.Charakter
-            Case tCennik.eCharakterCennika.predajny
+            Case tCennik.eCharakterCennika.Maloobchodný
                 lCenaNova = Convert.ToDecimal(BCalcEditCenaSDph.EditValue)
                 lCenaStara = KartaCenaDPH
-            Case tCennik.eCharakterCennika.nakupny
+            Case tCennik.eCharakterCennika.Veľkoobchodný
                 lCenaNova = Convert.ToDecimal(BCalcEditCenaBezDph.EditValue)
                 lCenaStara = KartaCenaBez
         End Select
@@ -276,10 +276,10 @@ Public Class EditPredajneCeny
         Dim lCalcEdit As bCalcEdit = Nothing
 
         Select Case Cennik.Charakter
-            Case tCennik.eCharakterCennika.predajny
+            Case tCennik.eCharakterCennika.Maloobchodný
                 lCenaOld = KartaCenaDPH
                 lCalcEdit = BCalcEditCenaSDph
-            Case tCennik.eCharakterCennika.nakupny
+            Case tCennik.eCharakterCennika.Veľkoobchodný
                 lCenaOld = KartaCenaBez
                 lCalcEdit = BCalcEditCenaBezDph
         End Select
@@ -302,13 +302,13 @@ Public Class EditPredajneCeny
         ' With no VAT rate, the rate stays 0 and net and gross come out equal.
         If KartaSadzbaDPH IsNot Nothing Then lSadzba = KartaSadzbaDPH.Percento
         Select Case Cennik.Charakter
-            Case tCennik.eCharakterCennika.predajny
+            Case tCennik.eCharakterCennika.Maloobchodný
                 lCena = Convert.ToDecimal(BCalcEditCenaSDph.EditValue)
                 ' A sales list derives net from gross. Example: gross 12 at 20 % gives 10. A
                 ' purchase list derives gross from net.
                 lNovaCena = lCena / ((lSadzba / 100) + 1)
                 lCalcEdit = BCalcEditCenaBezDph
-            Case tCennik.eCharakterCennika.nakupny
+            Case tCennik.eCharakterCennika.Veľkoobchodný
                 lCena = Convert.ToDecimal(BCalcEditCenaBezDph.EditValue)
                 lNovaCena = lCena * ((lSadzba / 100) + 1)
                 lCalcEdit = BCalcEditCenaSDph
@@ -346,9 +346,9 @@ Public Class EditPredajneCeny
         _CenaDPH = 0
         _CenaBez = 0
         Select Case Cennik.Charakter
-            Case tCennik.eCharakterCennika.predajny
+            Case tCennik.eCharakterCennika.Maloobchodný
                 _CenaDPH = Convert.ToDecimal(BCalcEditCenaSDph.EditValue)
-            Case tCennik.eCharakterCennika.nakupny
+            Case tCennik.eCharakterCennika.Veľkoobchodný
                 _CenaBez = Convert.ToDecimal(BCalcEditCenaBezDph.EditValue)
             Case Else
         End Select

@@ -17,7 +17,6 @@ Partial Public Class FormGenerovanieObjednavokZasoby
 
 #End Region
 
-    Private Property RepositoryKusy As ObneDor.Fw.Win.bRepositoryItemCalcEdit
 
     ''' <summary>
     ''' Returns a unit of work for every accounting year, other than the current one, that overlaps
