@@ -43,6 +43,11 @@ Public Enum ePlatnostKarty
     <Description("Neobjednávať")> Neobjednavat = 3
     ' s14g002l: the other data version's 'not introduced yet' (002 uPanelEditKartaNeskladova keeps it out of the list)
     <Browsable(False)> Nezavedena = 4
+    ' s15g002q: the other data version's card states (002 FormGenerovanieObjednavokZasoby: a current-contract card, and cancelled, blocked and suspended cards left out of orders)
+    <Browsable(False)> AktualnyKontrakt = 5
+    <Browsable(False)> Zrusena = 6
+    <Browsable(False)> Blokovana = 7
+    <Browsable(False)> Pozastavene = 8
 End Enum
 
 Public Enum ePrepravaPoziadavkaStav

@@ -409,6 +409,9 @@ Partial Public Class tKatalog : Inherits XpoEcoSunStav : Implements IOasisCeny, 
         <System.ComponentModel.Browsable(False)> ArticloveKarty_10 = 10
         ' The stock card picker's "all cards" choice (no variant filter; uPanelGridKarta's VyberVariantov list); no card is of it.
         <Global.System.ComponentModel.Browsable(False)> NeaplikovatVariant = -1
+        ' s15g002q: the other data version's project card and recommended-catalogue-number variant (002 FormGenerovanieObjednavokZasoby, LorreRex)
+        <System.ComponentModel.Browsable(False)> H_Projektu = 11
+        <System.ComponentModel.Browsable(False)> N_doporucajuce_katalogove_cislo = 12
     End Enum
 
     ''' <summary>

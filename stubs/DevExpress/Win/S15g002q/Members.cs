@@ -27,3 +27,8 @@ namespace DevExpress.XtraMap
         public override int GetHashCode() => Latitude.GetHashCode() ^ Longitude.GetHashCode();
     }
 }
+namespace DevExpress.XtraLayout
+{
+    // The control's horizontal place inside a layout item (002 FormGenerovanieObjednavokZasoby's designer); kept as set.
+    public partial class LayoutControlItem { public DevExpress.Utils.HorzAlignment ContentHorzAlignment { get; set; } }
+}

@@ -275,12 +275,12 @@ Partial Public Class FormGenerovanieObjednavokZasoby
 
                         ' Vyfiltrujeme všetky karty ktoré sú pod minimom alebo na minime
                         Alfa = Karty.Where(Function(x) ((x.SpodnyLimit > 0 OrElse x.DoporucZasoba > 0) AndAlso x.Stav <= x.SpodnyLimit) OrElse
-                                                  (x.DisponibilnyStav < x.SpodnyLimit AndAlso x.PlatnostKarty = ePlatnostKarty.Standard))
+                                                  (x.DisponibilnyStav < x.SpodnyLimit AndAlso x.PlatnostKarty = ePlatnostKarty.PlatnaKarta))
 
                     Else
                         ' Vyfiltrujeme všetky karty ktoré sú pod minimom
                         Alfa = Karty.Where(Function(x) ((x.SpodnyLimit > 0 OrElse x.DoporucZasoba > 0) AndAlso x.Stav < x.SpodnyLimit) OrElse
-                                                 (x.DisponibilnyStav < x.SpodnyLimit AndAlso x.PlatnostKarty = ePlatnostKarty.Standard))
+                                                 (x.DisponibilnyStav < x.SpodnyLimit AndAlso x.PlatnostKarty = ePlatnostKarty.PlatnaKarta))
 
                     End If
 
@@ -294,7 +294,7 @@ Partial Public Class FormGenerovanieObjednavokZasoby
                 End If
 
                 If ZobrazitVsetky Then
-                    Dim Sklad_Alfa_ = Karty.Where(Function(x) x.PlatnostKarty = ePlatnostKarty.Standard)
+                    Dim Sklad_Alfa_ = Karty.Where(Function(x) x.PlatnostKarty = ePlatnostKarty.PlatnaKarta)
                     ' ToList fixes this result now. The lambda reads the variable Alfa, which is
                     ' reassigned on the next line; a deferred query would then test each card
                     ' against the full standard set and come out empty.
