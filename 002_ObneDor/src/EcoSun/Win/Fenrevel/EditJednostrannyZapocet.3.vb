@@ -134,9 +134,9 @@ Partial Public Class EditJednostrannyZapocet
             polo = If(polz Is Nothing, New tJednostrannyZapocetPolozky(Uow) With {.TypPolozky = r.TypPolozky, .Saldo = r.Saldo}, polz)
 
             Select Case polo.TypPolozky
-                Case eTypPolozkyJednostrannehoZapoctu.FA
+                Case eTypPolozkyJednostrannehoZapoctu.Faktura
                     polo.Zapocet = r.Zapocet
-                Case eTypPolozkyJednostrannehoZapoctu.DO
+                Case eTypPolozkyJednostrannehoZapoctu.Dobropis
                     polo.Zapocet = r.Zapocet
                 Case eTypPolozkyJednostrannehoZapoctu.ZF
                     polo.Zapocet = r.Zapocet

@@ -509,8 +509,8 @@ Partial Public Class EditVzajomnyZapocet
     ''' that moment.
     ''' </summary>
     Private Sub EditVzajomnyZapocet_BeforeValidate() Handles Me.BeforeValidate
-        GenerujPolozky(xpFV, eTypPolozkyVzajomnehoZapoctu.FV)
-        GenerujPolozky(xpFD, eTypPolozkyVzajomnehoZapoctu.FD)
+        GenerujPolozky(xpFV, eTypPolozkyVzajomnehoZapoctu.FakturaVystavena)
+        GenerujPolozky(xpFD, eTypPolozkyVzajomnehoZapoctu.FakturaDosla)
     End Sub
 
 #End Region

@@ -129,7 +129,7 @@ Public Class ZapocetGenerovanieUhrad
     Private Sub InicializaciaData()
         xpcDruhy = New XPCollectionSun(Of tDruhUctDokladu)(Uow, CriteriaOperator.Parse("Neplatny=False"))
         ' Only the cash-book agenda is offered.
-        xpcAgenda = New XPCollectionSun(Of tAgendaPenaznyDennik)(Uow, CriteriaOperator.Parse("Kod=?", eJUagenda.PokladnicnaKniha))
+        xpcAgenda = New XPCollectionSun(Of tAgendaPenaznyDennik)(Uow, CriteriaOperator.Parse("Kod=?", eJUagenda.Pokladna))
         xpcUcty = New XPCollectionSun(Of tUcetAnalytika)(Uow, DajCriteriaAnalytUcet())
 
         If IsJU Then
@@ -168,9 +168,9 @@ Public Class ZapocetGenerovanieUhrad
 
     Private Sub InicializaciaDesing()
         Select Case Typ
-            Case tZapocet.eZapocetTyp.VzajomnyZapocet
+            Case tZapocet.eZapocetTyp.Vzajomny
                 Me.Text = "Vzájomný zápočet - generovanie úhrad"
-            Case tZapocet.eZapocetTyp.JednostranZapocet
+            Case tZapocet.eZapocetTyp.Jednostranny
                 Me.Text = "Jednostranný zápočet - generovanie úhrad"
         End Select
         HodnotyNacitajVsetky()

@@ -80,11 +80,11 @@ Public Class ZapocetVyberOrganizacie
 
         ' Any other Typ keeps the designer's captions.
         Select Case Typ
-            Case tZapocet.eZapocetTyp.vzajomne
+            Case tZapocet.eZapocetTyp.Vzajomny
                 Text = "Nový vzájomný zápočet - výber organizácie"
                 GridColumnSumaLava.Caption = "Suma vystavených"
                 GridColumnSumaPrava.Caption = "Suma došlých"
-            Case tZapocet.eZapocetTyp.jednostranne
+            Case tZapocet.eZapocetTyp.Jednostranny
                 Text = "Nový jednostranný zápočet - výber organizácie"
                 GridColumnSumaLava.Caption = "Faktúry"
                 GridColumnSumaPrava.Caption = "Dobropisy / Preuhradené Fa"

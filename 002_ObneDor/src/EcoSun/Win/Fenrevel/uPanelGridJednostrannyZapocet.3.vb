@@ -89,7 +89,7 @@ Partial Public Class uPanelGridJednostrannyZapocet
         Dim lDiffProtistrana As Decimal
         Dim lDennikZapisy As New List(Of tSaldoPol)
 
-        lVyberGenerovanie = New ZapocetGenerovanieUhrad(appWin, DirectCast(Uow, UnitOfWorkEcoSun), Zapocet, lForm.FindForm, tZapocet.eZapocetTyp.JednostranneFAvsFA)
+        lVyberGenerovanie = New ZapocetGenerovanieUhrad(appWin, DirectCast(Uow, UnitOfWorkEcoSun), Zapocet, lForm.FindForm, tZapocet.eZapocetTyp.Jednostranny)
         ' Date, account, document type, number, rate and agenda all come from this dialog.
         ' Cancelling it leaves nothing changed.
         If Not lVyberGenerovanie.ShowDialog() = DialogResult.OK Then Return
@@ -196,9 +196,9 @@ Partial Public Class uPanelGridJednostrannyZapocet
             If lFaktura.Saldo Is Nothing Then Continue For
 
             For Each lSalPol As tSaldoPol In lFaktura.Saldo.Polozky
-                If Not lSalPol.Typ = eSaldoPolTyp.Uhrada_alebo_prijem Then Continue For
+                If Not lSalPol.Typ = eSaldoPolTyp.Úhrada Then Continue For
                 If Not lSalPol.OidZdroj.Equals(pZapocet.Oid) Then Continue For
-                If Not lSalPol.FormaUhrady = eFormaUhrady.Z_ÚJV_JEDNOSTranny_zápoCet Then Continue For
+                If Not lSalPol.FormaUhrady = eFormaUhrady.ZAP Then Continue For
                 If lSalPol.ZauctUhr Then Continue For
 
                 ' The offset amount is returned in the saldo's currency, using the foreign amount
@@ -220,7 +220,7 @@ Partial Public Class uPanelGridJednostrannyZapocet
                 lUhradaVZozname.MazemZoZap = False
             Next
 
-            lFaktura.Saldo.AktualizujPoslaneZapocet(lUhrada, eOperacia.Mazanie)
+            lFaktura.Saldo.AktualizujPoslaneZapocet(lUhrada, eOperacia.Mínus)
 
         Next
 
@@ -236,9 +236,9 @@ Partial Public Class uPanelGridJednostrannyZapocet
             If lFaktura.Saldo Is Nothing Then Continue For
 
             For Each lSalPol As tSaldoPol In lFaktura.Saldo.Polozky
-                If Not lSalPol.Typ = eSaldoPolTyp.Uhrada_alebo_prijem Then Continue For
+                If Not lSalPol.Typ = eSaldoPolTyp.Úhrada Then Continue For
                 If Not lSalPol.OidZdroj.Equals(pZapocet.Oid) Then Continue For
-                If Not lSalPol.FormaUhrady = eFormaUhrady.Z_ÚJV_JEDNOSTranny_zápoCet Then Continue For
+                If Not lSalPol.FormaUhrady = eFormaUhrady.ZAP Then Continue For
                 If lSalPol.ZauctUhr Then Return False
             Next
         Next
@@ -256,8 +256,8 @@ Partial Public Class uPanelGridJednostrannyZapocet
         lUhrada.Tabulka = pZapocet.GetType.ToString
         ' The source year is the application's current year, not the year of the payment date.
         lUhrada.RokZdroja = pZapocet.AplikaciaDataEcoSun.ROT.AppRok.Rok
-        lUhrada.Typ = eSaldoPolTyp.Uhrada_alebo_prijem
-        lUhrada.FormaUhrady = eFormaUhrady.Z_ÚJV_JEDNOSTranny_zápoCet
+        lUhrada.Typ = eSaldoPolTyp.Úhrada
+        lUhrada.FormaUhrady = eFormaUhrady.ZAP
 
         lUhrada.Datum = pDatum
         lUhrada.Ucet = pUcet
@@ -320,7 +320,7 @@ Partial Public Class uPanelGridJednostrannyZapocet
                     Return
                 End If
 
-                lform = New ZapocetVyberOrganizacie(oAplikaciaWin, ParentForm, PonukaOrganizacii, tZapocet.eZapocetTyp.JednostranneFAvsFA)
+                lform = New ZapocetVyberOrganizacie(oAplikaciaWin, ParentForm, PonukaOrganizacii, tZapocet.eZapocetTyp.Jednostranny)
                 lDialogResult = lform.ShowDialog()
 
                 ' The dialog also counts as accepted when it leaves an organisation selected.

@@ -259,7 +259,7 @@ Public Class uPanelGridVzajomnyZapocet
 
         ' upanelAleboEditForm must be a uPanelGridVzajomnyZapocet or an EditVzajomnyZapocet. For
         ' any other type control stays Nothing. The grid refresh later happens only for the panel.
-        Dim wUhrady As New ZapocetGenerovanieUhrad(appWin, CType(Uow, UnitOfWorkEcoSun), Zapocet, control.FindForm, tZapocet.eZapocetTyp.ZapocitanieVzajomne)
+        Dim wUhrady As New ZapocetGenerovanieUhrad(appWin, CType(Uow, UnitOfWorkEcoSun), Zapocet, control.FindForm, tZapocet.eZapocetTyp.Vzajomny)
         If wUhrady.ShowDialog = DialogResult.OK Then
             For Each polozka In Zapocet.FakturyVystavene
                 If polozka.Saldo Is Nothing Then Continue For
@@ -269,7 +269,7 @@ Public Class uPanelGridVzajomnyZapocet
 
                 ' Takes the offset amount off the saldo's pending-offset total as the real payment
                 ' is added. ZrusitUhradyCore puts it back with eOperacia.Pridanie.
-                polozka.Saldo.AktualizujPoslaneZapocet(polozka.Zapocet, eOperacia.Odstranenie)
+                polozka.Saldo.AktualizujPoslaneZapocet(polozka.Zapocet, eOperacia.Mínus)
             Next
             For Each polozka In Zapocet.FakturyDosle
                 If polozka.Saldo Is Nothing Then Continue For
@@ -277,7 +277,7 @@ Public Class uPanelGridVzajomnyZapocet
                 polozka.Saldo.Polozky.Add(uhrada)
                 If Not PouzitePolozky.Contains(uhrada) Then PouzitePolozky.Add(uhrada)
 
-                polozka.Saldo.AktualizujPoslaneZapocet(polozka.Zapocet, eOperacia.Odstranenie)
+                polozka.Saldo.AktualizujPoslaneZapocet(polozka.Zapocet, eOperacia.Mínus)
             Next
 
             Zapocet.Generovane = True
@@ -349,9 +349,9 @@ Public Class uPanelGridVzajomnyZapocet
             ' Payments are gathered first and deleted afterwards, so the Polozky collection is not
             ' changed while it is being enumerated.
             For Each uhrada As tSaldoPol In polozka.Saldo.Polozky
-                If uhrada.Typ <> eSaldoPolTyp.Uhrada Then Continue For
+                If uhrada.Typ <> eSaldoPolTyp.Úhrada Then Continue For
                 If Not uhrada.OidZdroj.Equals(pZapocet.Oid) Then Continue For
-                If uhrada.FormaUhrady <> eFormaUhrady.VzajomnyZapocet Then Continue For
+                If uhrada.FormaUhrady <> eFormaUhrady.ZAP Then Continue For
                 If uhrada.ZauctUhr Then Continue For
 
                 ' The amount is taken in the saldo's currency: Uhrada for home currency, CmUhrada
@@ -376,7 +376,7 @@ Public Class uPanelGridVzajomnyZapocet
                 End If
                 uhrada.MazemZoZap = False
             Next
-            polozka.Saldo.AktualizujPoslaneZapocet(sumaPoslaneZapocet, eOperacia.Pridanie)
+            polozka.Saldo.AktualizujPoslaneZapocet(sumaPoslaneZapocet, eOperacia.Plus)
 
         Next
     End Sub
@@ -390,9 +390,9 @@ Public Class uPanelGridVzajomnyZapocet
         For Each polozka In pFaktury
             If polozka.Saldo Is Nothing Then Continue For
             For Each uhrada As tSaldoPol In polozka.Saldo.Polozky
-                If uhrada.Typ <> eSaldoPolTyp.Uhrada Then Continue For
+                If uhrada.Typ <> eSaldoPolTyp.Úhrada Then Continue For
                 If Not uhrada.OidZdroj.Equals(pZapocet.Oid) Then Continue For
-                If uhrada.FormaUhrady <> eFormaUhrady.VzajomnyZapocet Then Continue For
+                If uhrada.FormaUhrady <> eFormaUhrady.ZAP Then Continue For
                 If uhrada.ZauctUhr Then Return False
             Next
         Next
@@ -411,8 +411,8 @@ Public Class uPanelGridVzajomnyZapocet
         fPolozka.Tabulka = pZapocet.GetType.ToString
         ' The source year comes from the application's current year, not from pDatum.
         fPolozka.RokZdroja = pZapocet.AplikaciaDataEcoSun.ROT.AppRok.Rok
-        fPolozka.Typ = eSaldoPolTyp.Uhrada
-        fPolozka.FormaUhrady = eFormaUhrady.VzajomnyZapocet
+        fPolozka.Typ = eSaldoPolTyp.Úhrada
+        fPolozka.FormaUhrady = eFormaUhrady.ZAP
         fPolozka.Datum = pDatum
         ' Under JU, account and document type are left empty here. GenerujZapisDoDennika later
         ' overwrites DruhDokladu and CisloDokladu from the cash-book entry.
@@ -473,7 +473,7 @@ Public Class uPanelGridVzajomnyZapocet
                     Info.Vystraha("V salde neexistujú žiadne záznamy, ktoré by bolo možné vzájomne započítať!")
                     nespusti = True
                 Else
-                    Dim f As New ZapocetVyberOrganizacie(Me.oAplikaciaWin, Me.ParentForm, PonukaOrganizacii, tZapocet.eZapocetTyp.ZapocitanieVzajomne)
+                    Dim f As New ZapocetVyberOrganizacie(Me.oAplikaciaWin, Me.ParentForm, PonukaOrganizacii, tZapocet.eZapocetTyp.Vzajomny)
                     Dim dr = f.ShowDialog
 
                     'nevybrano na vstupe defaultnu a vybral organizaciu v zozname ( len preto aby sa pustilo dalej
