@@ -526,6 +526,8 @@ Public Enum eCenoveHladiny
     <Browsable(False)> <Description("Presná cena")> Presny = 66
     ' s15g002o: price type 9 of 002's GridHistoriaCeny (its comments: "cislo 9", the other purchase price)
     <Browsable(False)> <Description("Ostatná nákupná cena")> OstatnaNakupna = 9
+    ' s15g002q: the other version's average price as a markup source (002 EditPredajneCeny reads the catalogue's CenaPriem12)
+    <Browsable(False)> <Description("Priemerná cena")> Priemerna = 67
 End Enum
 
 Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu
