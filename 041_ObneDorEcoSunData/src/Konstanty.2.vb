@@ -1382,9 +1382,9 @@ Public Enum eTpoh
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("OdoslanieNaOprav")> OdoslanieNaOprav = 947
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("OdoslanieNaReklamaciu")> OdoslanieNaReklamaciu = 948
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("VrateniePraznychSchranok")> VrateniePraznychSchranok = 949
-    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("VratenePrecistene")> VratenePrecistene = 950
-    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("VratenePrekategorizovane")> VratenePrekategorizovane = 951
-    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("VrateniePoOprave")> VrateniePoOprave = 952
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("VratenePrecistene")> VratenePrecistene = 956
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("VratenePrekategorizovane")> VratenePrekategorizovane = 957
+    <System.ComponentModel.Browsable(False), System.ComponentModel.Description("VrateniePoOprave")> VrateniePoOprave = 958
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("R007")> R007 = 953
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("V001")> V001 = 954
     <System.ComponentModel.Browsable(False), System.ComponentModel.Description("VaMP")> VaMP = 955
