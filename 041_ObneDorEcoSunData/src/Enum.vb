@@ -212,6 +212,12 @@ Public Enum enumZdravotnyStav
     <System.ComponentModel.Browsable(False)> CiastocnyInvaliditaTZP = 106
     <System.ComponentModel.Browsable(False)> TelesneZdrHendikepovanaOsoba = 107
     <System.ComponentModel.Browsable(False)> StarobnyInvalidnyDochodca = 108
+    <System.ComponentModel.Browsable(False)> Zamestnanec = 109 ' 003 TlacakVyberZS: another version's states its list of employees filters on (employee, maternity, OCR/PN, PN, maternity with social hours, suspended agreement); none stored here
+    <System.ComponentModel.Browsable(False)> MaterskaDovolenka = 110
+    <System.ComponentModel.Browsable(False)> OcrPnb = 111
+    <System.ComponentModel.Browsable(False)> Pn = 112
+    <System.ComponentModel.Browsable(False)> MaterskaSocHod = 113
+    <System.ComponentModel.Browsable(False)> Preruseny_Pomer_Dohoda = 114
 End Enum
 
 ''' <summary>

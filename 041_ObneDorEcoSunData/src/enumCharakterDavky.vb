@@ -13,6 +13,7 @@ Public Enum enumCharakterDavky
 
     <Description("Aditívna")>
     Aditívna = 3
+    <System.ComponentModel.Browsable(False)> ZalohovaDavka = 4 ' 003 TlacakRegistracneListyZP: another version's advance batch, its default when none is chosen
 
 End Enum
 

@@ -18,6 +18,7 @@ namespace DevExpress.Spreadsheet
     public interface IWorkbook
     {
         WorksheetCollection Worksheets { get; }
+        void SaveDocument(string path, DocumentFormat format);
     }
 
     public partial class Workbook : IWorkbook

@@ -317,7 +317,7 @@ Namespace EcoSun.Win.Pam
             Dim lFilename As String = Path.Combine(lVystupDir, in_Nazov)
 
             ' Saving happens before the dialog, so the file exists even if the user cancels.
-            workbook.SaveDocument(lFilename, DocumentFormat.OpenXml)
+            workbook.SaveDocument(lFilename, DevExpress.Spreadsheet.DocumentFormat.OpenXml)
 
             Dim openFileDialog As New OpenFileDialog With {
                 .InitialDirectory = lVystupDir,

@@ -175,7 +175,7 @@ Public Class TlacakRegistracneListySP
 
             Me.VytvorPDF(roworg, SocPoist, lDirectoryName, lOriginalFDFName, lOriginalPDFName, lAke, lShowAfterCreate, False)
             If roworg.GetType Is GetType(tPamRegistracnyListFO) Then
-                If DirectCast(roworg, tPamRegistracnyListFO).DruhNepritomnosti = enumDruhNepritomnosti.RodicovskyDovol Then
+                If DirectCast(roworg, tPamRegistracnyListFO).DruhNepritomnosti = enumDruhNepritomnosti.Rodičovská_dovolenka Then
                     ' Parental leave gets a second form with in_RodDov set. Both files come from
                     ' the same template, and the _rd suffix keeps the second from overwriting the
                     ' first.
@@ -213,7 +213,7 @@ Public Class TlacakRegistracneListySP
         End If
         'vystupny adresar
         If String.IsNullOrEmpty(Me.tempUserDirectory) = True Then
-            Me.tempUserDirectory = Me.oAplikaciaWin.AplikaciaData.Cesty.UsersDir(in_DirectoryName, , Me.oAplikaciaWin.AplikaciaData.AktualnyUzivatel.LoginMeno)
+            Me.tempUserDirectory = Me.oAplikaciaWin.AplikaciaData.Cesty.UsersDir(in_DirectoryName, False, Me.oAplikaciaWin.AplikaciaData.AktualnyUzivatel.LoginMeno)
         Else
             Me.tempUserDirectory = System.IO.Path.Combine(Me.tempUserDirectory, in_DirectoryName)
         End If
@@ -242,7 +242,7 @@ Public Class TlacakRegistracneListySP
         Dim tempDirectory As String = AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.Uzivatel, EnumDefDir.Data)
         Me.tempUserDirectory = ExportXML.FindOutputDirectory("RL")
         If String.IsNullOrEmpty(Me.tempUserDirectory) = True Then
-            Me.tempUserDirectory = AplikaciaData.Cesty.UsersDir(lDirectoryName, , AplikaciaData.AktualnyUzivatel.LoginMeno)
+            Me.tempUserDirectory = AplikaciaData.Cesty.UsersDir(lDirectoryName, False, AplikaciaData.AktualnyUzivatel.LoginMeno)
         Else
             Me.tempUserDirectory = System.IO.Path.Combine(Me.tempUserDirectory, lDirectoryName)
         End If
@@ -262,7 +262,7 @@ Public Class TlacakRegistracneListySP
         If iCount > 0 Then lTargetXMLName = CSTarget
 
         ' The XML is written in UTF-8.
-        ExportXML.InitializeFilesText(System.IO.Path.Combine(Me.tempUserDirectory, lTargetXMLName), System.Text.Encoding.UTF8, Me.oTlacakTree.Index)
+        ExportXML.InitializeFilesText(System.IO.Path.Combine(Me.tempUserDirectory, lTargetXMLName), System.Text.Encoding.UTF8, Me.oTlacakTree.Index, lShowAfterCreate)
         ExportXML.ReplaceAllNodes(lAke)
         If lShowAfterCreate Then
 

@@ -535,7 +535,7 @@ Public Class TlacakRegistracneListyZP
     End Sub
 
     Private Sub BSimpleButtonNahlad_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BSimpleButtonNahlad.Click
-        Nahlad(OdkialTlacim, eTypTlace.Standard)
+        Nahlad(OdkialTlacim, eTypTlace.Report)
     End Sub
 
 End Class

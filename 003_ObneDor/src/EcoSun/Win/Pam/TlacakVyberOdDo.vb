@@ -182,7 +182,7 @@ Public Class TlacakVyberOdDo
 
     Private Sub VytvorISCP_XML(ByVal in_uow As UnitOfWorkEcoSun, ByVal in_SuborNazov As String)
 
-        Dim tempDirectory As String = Me.AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.NapovedaDir)
+        Dim tempDirectory As String = Me.AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.NapovedaDir, EnumDefDir.Predvoleny)
         Me.tempUserDirectory = Me.AplikaciaData.Cesty.UsersDir("ISCP_TREXIMA_XML", False, AplikaciaData.AktualnyUzivatel.LoginMeno, "")
         Subory.AdresarKontrolaVytvor(Me.tempUserDirectory)
 
@@ -223,7 +223,7 @@ Public Class TlacakVyberOdDo
             objExportToXML.SetSourceObject(Me.Uow, Me.MainCollection)
         End If
 
-        Dim tempDirectory As String = Me.AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.NapovedaDir)
+        Dim tempDirectory As String = Me.AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.NapovedaDir, EnumDefDir.Predvoleny)
         Me.tempUserDirectory = Me.AplikaciaData.Cesty.UsersDir(lDirectoryName, False, AplikaciaData.AktualnyUzivatel.LoginMeno, "")
         Subory.AdresarKontrolaVytvor(Me.tempUserDirectory)
 

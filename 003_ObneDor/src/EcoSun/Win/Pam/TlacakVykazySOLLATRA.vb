@@ -148,7 +148,7 @@ Public Class TlacakVykazySOLLATRA
         End While
         If i > 0 Then lTargetXMLName = newXMLName
 
-        lExportToXMLPam.InitializeFiles(IO.Path.Combine(vDirectoryPriloh, lOriginalXMLName), IO.Path.Combine(vDirectoryPriloh, lOriginalXSDName), IO.Path.Combine(Me.tempUserDirectory, lTargetXMLName), IO.Path.Combine(Me.tempUserDirectory, lTargetXSDName))
+        lExportToXMLPam.InitializeFiles(IO.Path.Combine(vDirectoryPriloh, lOriginalXMLName), IO.Path.Combine(vDirectoryPriloh, lOriginalXSDName), IO.Path.Combine(Me.tempUserDirectory, lTargetXMLName), IO.Path.Combine(Me.tempUserDirectory, lTargetXSDName), lShowAfterCreate)
 
         ' CInt turns an empty payment number into 0 and rounds a fraction to the nearest even
         ' integer, so 2.5 becomes 2.

@@ -60,7 +60,7 @@ Public Class TlacakZalohovaListina
             SpolFun.BindXpoGridLookup(BLookUpEditPracovnyPomer, tPamPracovnyPomer.Fields.CelyNazovPP.PropertyName, xpCollection, tPamPracovnyPomer.Fields.Cislo.PropertyName, New String() {tPamPracovnyPomer.Fields.Cislo.PropertyName, tPamPracovnyPomer.Fields.Zamestnanec.PropertyName + "." + tZamestnanec.Fields.CeleMeno.PropertyName},Nothing , 0)
             BEnumGridLookUpEditTriedenie.SetParams(Nothing,nothing,GetType(enumTriedenieCisloZamestnanec))
             ' Sorting by employee number is the default.
-            BEnumGridLookUpEditTriedenie.EditValue = enumTriedenieCisloZamestnanec.CisloPoskytovatela
+            BEnumGridLookUpEditTriedenie.EditValue = enumTriedenieCisloZamestnanec.Čísla_PP
         End If
     End Sub
     Public Overrides Sub PripravParametreReportu(odkial As eGroupNastavenieTlace, lcotlacim As eTypTlace)
@@ -103,7 +103,7 @@ Public Class TlacakZalohovaListina
                 lSorting.Add(New SortProperty(tPamMzdyVypocet.Fields.PracPomer.PropertyName + "." + tPamPracovnyPomer.Fields.Parametre.PropertyName + "." + tPamParPracPomer.Fields.HS.PropertyName + "." + tHS.Fields.Cislo.PropertyName, SortingDirection.Ascending))
                 lSorting.Add(New SortProperty(tPamMzdyVypocet.Fields.PracPomer.PropertyName + "." + tPamPracovnyPomer.Fields.Parametre.PropertyName + "." + tPamParPracPomer.Fields.VyplatneMiesto.PropertyName, SortingDirection.Ascending))
                 ' Any sort value other than CisloPoskytovatela sorts by surname.
-                If CInt(BEnumGridLookUpEditTriedenie.EditValue) = enumTriedenieCisloZamestnanec.CisloPoskytovatela Then
+                If CInt(BEnumGridLookUpEditTriedenie.EditValue) = enumTriedenieCisloZamestnanec.Čísla_PP Then
                     lSorting.Add(new SortProperty(tPamMzdyVypocet.Fields.PracPomer.PropertyName + "." + tPamPracovnyPomer.Fields.Cislo.PropertyName, DevExpress.Xpo.DB.SortingDirection.Ascending))
                 Else
                     lSorting.Add(New SortProperty(tPamMzdyVypocet.Fields.PracPomer.PropertyName + "." + tPamPracovnyPomer.Fields.Zamestnanec.PropertyName + "." + tZamestnanec.Fields.Priezvisko.PropertyName, SortingDirection.Ascending))

@@ -1,0 +1,153 @@
+Imports System.ComponentModel
+
+Namespace EcoSun.Win.Pam
+    ' The print tree's entry indexes (TlacakObjektPam.pridajRiadok, third argument) under the names TlacakELDP's
+    ' Tlac/PoShowGroup branches give them; each value is the index the branch's comment names and the tree's caption
+    ' shows (e.g. 2281 Mesačný prehľad).
+    Public Enum eMzdyTlac
+        TlacMzdovy_list = 119
+        RekapitulaciaMiezd = 161
+        RekapitulaciaMiezdKS = 162
+        TlacTJPas = 170
+        TlacPrijemZamestnanca = 301
+        TlacZiadostRocneZuctovanie = 302
+        TlacRocneZuctovanie = 303
+        TlacHlaseniaSP = 304
+        TlacPotvrdeniePreFinUrad = 305
+        TlacVyhlasenieZamestnanca = 306
+        TlacNemocenske = 401
+        TlacSocialnaPoistovna = 1301
+        TlacMzdovyList = 1407
+        TlacMzdovyListVlastny = 1408
+        TlacCenaPrace = 1409
+        TlacZoznamMzdovychListov = 1415
+        TlacPovinneHlasenie_ON = 2281
+        TlacPovinneHlasenie_ETD1 = 2282
+        TlacRozborMzdNakladov = 2501
+        TlacPrehladHrubychMiezd = 2502
+        TlacPrehladOdpracovanychHodin = 2503
+        TlacPrehladOdpracovanychNadcasovychHodin = 2504
+        TlacPrehladOdpracovanychNocnychHodin = 2505
+        TlacPrehladOdpracovanychPohotovostnychHodin = 2506
+        TlacPrehladPriemernychZarobkov = 2507
+        TlacPrehladVykazov = 2508
+        TlacCerpanieMzdProstriedkovZZakazky = 2509
+        TlacPrehladStipendiaDuaVzdeulavanie = 2510
+        TlacPrehladVyplatenychMiezd = 2511
+        TlacPrehladCistychMiezd = 2513
+        TlacPrehladNadcasoveHodinyVikendy = 2514
+        TlacPrehladNadcHodinDohody = 2515
+        TlacOpisCiselnikovOdchvylok = 2516
+        TlacPrispevokNaRekreaciuASportovuCinnostDietata = 2517
+        TlacPlatobnyPrikazNezarucDane = 2518
+        TlacPrehladFondov = 2519
+        TlacVymeriavaciaZakladZaPeriodu = 2520
+        Gastro_karta = 2542
+        PrehladFinancnehoPrispevku = 2544
+        TlacPrehladNepenazPrijemDo500 = 2560
+        PrehladPrekazokVPrace = 3005
+        PrehladNahradyPrijmu = 3008
+        PrehladDniMemoc = 3010
+        TlacZapoctovyList = 4001
+        TlacPotvrdeniaZamestnOProtetiNezamNarok = 4002
+        TlacPotvrdeniePrijmuOdZam = 4004
+        TlacPotvrdeniePrijmu12Mesiacov = 4005
+        TlacPotvrdeniaZamestnOProtetiZamNarok = 4006
+        TlacPotvrdenieZDrazkyZDoh = 4010
+        TlacPotvrdenieOTrvaniPP = 4020
+        Platove_kategorie = 4402
+        Zamestnanci_podla_platovej_kategorie = 4403
+    End Enum
+    Public Enum eNastavenieTlac
+        PrehladDovoleniek = 3001
+        PrehladZostatkovDovoleniek = 3002
+        PrehladMinDovoleniek = 3003
+        PrehladCerpaniaDovoleniek = 3004
+        PrehladNadcasiACinnosti = 3006
+        PrehladCerpaniaVolna_Vzdelavanie_Urastenie = 3007
+        PrehladNahradyPrijmuPodlaDruhu = 3009
+        PlanDovoleniek = 3012
+        PocetZamestnancov_123 = 8003
+    End Enum
+    ' Another version's report families, no entry of this tree: values outside its indexes, so their branches stay idle.
+    Public Enum enumPamTlacov
+        <Browsable(False)> tlac1a_2017 = 90001
+        <Browsable(False)> tlac1b_dohoda = 90002
+        <Browsable(False)> tlac3a_2019 = 90003
+        <Browsable(False)> tlacDlhodObracanieDochVyrovVypocetu = 90004
+        <Browsable(False)> tlacDruhaCastFin = 90005
+        <Browsable(False)> tlacFiltPP_SP_zamVodneZam = 90006
+        <Browsable(False)> tlacGrafSaldoDaneSP = 90007
+        <Browsable(False)> tlacInformaciaMzDrVyrovVypOznamDaneOPrespolPodielNeplnZdr = 90008
+        <Browsable(False)> tlacObYKrDoKonkurzuALevelIII = 90009
+        <Browsable(False)> tlacPotEcoSun = 90010
+        <Browsable(False)> tlacPotvNaSJP = 90011
+        <Browsable(False)> tlacPotvPrRozAP = 90012
+        <Browsable(False)> tlacPotvrdNeNarokuNaMenocenskuDavku = 90013
+        <Browsable(False)> tlacPotvrdenieNaPrijimatela = 90014
+        <Browsable(False)> tlacPotvrdenieZamUspor = 90015
+        <Browsable(False)> tlacPotvrdenieZamestOTrvaniPP = 90016
+        <Browsable(False)> tlacPrehlaAgModZamLimiStrav = 90017
+        <Browsable(False)> tlacPrehlaAgModZamStrav = 90018
+        <Browsable(False)> tlacPrehlaAgModZamStravStravy = 90019
+        <Browsable(False)> tlacPrehladMzDovStrediskUsr = 90020
+        <Browsable(False)> tlacPrehladMzDovStrediskUsrMax12Mes = 90021
+        <Browsable(False)> tlacPrehladMzDovStrediskUsrPodSkupin = 90022
+        <Browsable(False)> tlacPrehladMzdKModulAmeny = 90023
+        <Browsable(False)> tlacPrehladMzdLikvidacnychZostat = 90024
+        <Browsable(False)> tlacRepDochodoveZloz = 90025
+        <Browsable(False)> tlacRepFiltMzKVPSenProdSpolecnost = 90026
+        <Browsable(False)> tlacRepMesDokladMzDohPoslNestal = 90027
+        <Browsable(False)> tlacRepMzdySPrijUhrnPreNeses12mes = 90028
+        <Browsable(False)> tlacRepOdboryDoDochodku = 90029
+        <Browsable(False)> tlacRepOdboryDoDochodkuStrediska = 90030
+        <Browsable(False)> tlacRepPoslednychNstalyDochKVPSenior = 90031
+        <Browsable(False)> tlacRepSumaMzDohPoslNstalych = 90032
+        <Browsable(False)> tlacRepSumaMzDohPoslNstalychStrediska = 90033
+        <Browsable(False)> tlacRepVymZaklaDanovPoiste = 90034
+        <Browsable(False)> tlacRepVymZaklaDanovPoisteSubjekt = 90035
+        <Browsable(False)> tlacRepVymZaklaDanovPoisteSubjektRP = 90036
+        <Browsable(False)> tlacRepVypocetZamestHodnotNaMesiac = 90037
+        <Browsable(False)> tlacRepVypocetZamstancom = 90038
+        <Browsable(False)> tlacRepZamestSkupiny2011 = 90039
+        <Browsable(False)> tlacRephodnotyrelevanMZDanovychSkupin1_12mes = 90040
+        <Browsable(False)> tlacRocnaUctovkaDane = 90041
+        <Browsable(False)> tlacRocnaUctovkaSoc = 90042
+        <Browsable(False)> tlacSadzobnikSocPoist = 90043
+        <Browsable(False)> tlacStrediska = 90044
+        <Browsable(False)> tlacStvrtrocnyVykaz_pred2017 = 90045
+        <Browsable(False)> tlacVykazDanDav = 90046
+        <Browsable(False)> tlacVykazDanovVyrovnanie = 90047
+        <Browsable(False)> tlacVykazPP1Ro = 90048
+        <Browsable(False)> tlacVykazPrSP3_do_2020 = 90049
+        <Browsable(False)> tlacVykazPrijDanDav = 90050
+        <Browsable(False)> tlacVykazSP1Mes = 90051
+        <Browsable(False)> tlacVykazSP1MesKontrola = 90052
+        <Browsable(False)> tlacVykazSP1MesMenaTuzemskaHromadne = 90053
+        <Browsable(False)> tlacVykazSP1Mes_pred2016 = 90054
+        <Browsable(False)> tlacVymerMzdyPrijemnikaStravnehoOso = 90055
+        <Browsable(False)> tlacVymerMzdyPrijemnikaStravnehoZam = 90056
+        <Browsable(False)> tlacVyrovnFin_191_2003 = 90057
+        <Browsable(False)> tlacVyrovnFin_2010 = 90058
+        <Browsable(False)> tlacVyrovnFin_2014 = 90059
+        <Browsable(False)> tlacVyrovnaciVykaz1A_2020 = 90060
+        <Browsable(False)> tlacVyrovnaciVykaz3A_2019 = 90061
+        <Browsable(False)> tlacVyrovnaciVykazSpolRozVyp = 90062
+        <Browsable(False)> tlacVyrovnaciVykazVynos2010FOAmeny = 90063
+        <Browsable(False)> tlacVyrovnaciVykazVynos2010ok = 90064
+        <Browsable(False)> tlacVyrovnaciVykazVynos2010zamest = 90065
+        <Browsable(False)> tlacVyrovnaciVykazVynos2010zamestAmeny = 90066
+        <Browsable(False)> tlacVyrovnaciVykazVynos2014ok = 90067
+        <Browsable(False)> tlacVyrovnaciVykazVynos2014zamest = 90068
+        <Browsable(False)> tlacVyrovnaciVykazVynos2014zamestAmeny = 90069
+        <Browsable(False)> tlacVyrovnaciVykazVynos2018FO = 90070
+        <Browsable(False)> tlacVyrovnaciVykazVynos2018ZP = 90071
+        <Browsable(False)> tlacVyrovnaciVykazVynos2018ZPAMENY = 90072
+        <Browsable(False)> tlacVyrovnanieDaneRok = 90073
+        <Browsable(False)> tlacZAM10_2015 = 90074
+        <Browsable(False)> tlacZoznamDoDochodkoveSporenie = 90075
+        <Browsable(False)> tlacZoznamDochodkovychSporeni = 90076
+        <Browsable(False)> tlacZoznamDochodkovychSporeniDohoda = 90077
+        <Browsable(False)> tlac_JPaFP = 90078
+    End Enum
+End Namespace

@@ -1,0 +1,40 @@
+Imports System.ComponentModel
+
+Namespace EcoSun.Win.Pam
+    ' s15 g003g: enums 003's print forms name and no part holds. The tree ones hold the index of the entry (the third
+    ' argument of TlacakObjektPam.pridajRiadok) whose caption the form's branch shows; TlacakForm.TreeItem.ParentIndex
+    ' is the entry's own index.
+
+    ''' <summary>TlacakVyberOdDo: "Zoznam zamestnancov podľa dátumu narodenia" (5).</summary>
+    Public Enum eRPTZamestnanciPodlaNarodenia
+        RPT_ZamestnanciPodlaNarodenia = 5
+    End Enum
+
+    ''' <summary>TlacakVyberOdDo: "Štvrťročný výkaz o cene práce ISCP" (8001), the ISCP XML for Trexima.</summary>
+    Public Enum eRPTISCP
+        ISCP_TREXIMA_XML = 8001
+    End Enum
+
+    ''' <summary>TlacakRodinniPrislusnici: "Prehľad rodinných príslušníkov" (8).</summary>
+    Public Enum eTlacakTree
+        RodinniPrislusnici = 8
+    End Enum
+
+    ''' <summary>The working period's month (AplikaciaData.ROT.Obdobie, 1-12); 0 while none is set.</summary>
+    Public Enum eObdobieMesiaca
+        NedefinovanyMesiac = 0
+    End Enum
+
+    ' TlacakRegistracneListyZP (the insurers' notices, opened by MostikWinPamDll with the panel's default print choice):
+    ' another version's tree entries, none in this tree: values outside its indexes.
+    Public Enum eTlacest16PAM_Win
+        <Browsable(False)> OznameniaZP = 90201
+        <Browsable(False)> OznameniaZP_Poistovne = 90202
+        <Browsable(False)> OznameniaZP_Poistovna = 90203
+    End Enum
+
+    Public Enum eTreeItemsNastaveniaTlace
+        <Browsable(False)> tlacak16PAM_Win_PAM_ZDRAVOTNEPOISTOVNE = 90211
+        <Browsable(False)> tlacak16PAM_Win_PAM_POISTOVNA = 90212
+    End Enum
+End Namespace

@@ -1,0 +1,38 @@
+// Stands in for the suite's spreadsheet members that the payroll exports (003 TlacakExport, ExportToXLSPam) use on a
+// new workbook: the active sheet of the collection and a row's style (alignment), through ClosedXML as the rest does.
+using System;
+using ClosedXML.Excel;
+
+namespace DevExpress.Spreadsheet
+{
+    public partial class WorksheetCollection
+    {
+        Worksheet aktivny;
+        /// <summary>The sheet the saved workbook opens on.</summary>
+        public Worksheet ActiveWorksheet
+        {
+            get => aktivny ?? (Count > 0 ? this[0] : null);
+            set { aktivny = value; value?.xl?.SetTabActive(); }
+        }
+    }
+
+    public partial class Row
+    {
+        /// <summary>The row's style (a new workbook's rows only).</summary>
+        public RowStyle Style
+        {
+            get
+            {
+                if (xlRow == null) throw new InvalidOperationException("Rows are styled in a new workbook only.");
+                return new RowStyle(xlRow.Style);
+            }
+        }
+    }
+
+    public class RowStyle
+    {
+        readonly IXLStyle s;
+        internal RowStyle(IXLStyle style) { s = style; }
+        public Alignment Alignment => new Alignment(s.Alignment);
+    }
+}
