@@ -92,6 +92,7 @@ Public Enum eTypTlace
     ExportTo = 6
     DesignerRibon = 7
     <System.ComponentModel.Browsable(False)> VynutenyNajnix = 100 ' 003 MostikWinPamDll: another version's forced print mode (value unknown; no branch here names it)
+    <System.ComponentModel.Browsable(False)> RTF = 101 ' 003 TlacakPracZmluvy: another version's member, no counterpart here (s15 g003g)
 End Enum
 
 Public Enum eTypTlaceniaTlacak

@@ -218,6 +218,15 @@ Public Enum enumZdravotnyStav
     <System.ComponentModel.Browsable(False)> Pn = 112
     <System.ComponentModel.Browsable(False)> MaterskaSocHod = 113
     <System.ComponentModel.Browsable(False)> Preruseny_Pomer_Dohoda = 114
+    <System.ComponentModel.Browsable(False)> UbezpecenecDovrsil2OrokPredNavrhovanouVP = 115 ' 003 TlacakELDP: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> nezaradené = 116
+    <System.ComponentModel.Browsable(False)> PracujuciDoPracZmluvy = 117
+    <System.ComponentModel.Browsable(False)> PracujuciNieJePoistencom = 118
+    <System.ComponentModel.Browsable(False)> Student = 119
+    <System.ComponentModel.Browsable(False)> UPFond = 120
+    <System.ComponentModel.Browsable(False)> Duchovny = 121
+    <System.ComponentModel.Browsable(False)> Invalidny_tretieho_stupna_status = 122
+    <System.ComponentModel.Browsable(False)> Invalidny_prveho_alebo_druheho_stupna_status = 123
 End Enum
 
 ''' <summary>
@@ -331,6 +340,7 @@ Public Enum enumTriedeniePriemery
     <Description("HS a Priezviska")> HS_Priezviska = 3
 
 
+    <System.ComponentModel.Browsable(False)> HSPriTitZam = 5 ' 003 TlacakVyplatnePasky: another version's member, no counterpart here (s15 g003g)
 End Enum
 
 ''' <summary>
@@ -352,6 +362,15 @@ Public Enum enumTriedenieCisloZamestRC
     <Description("Priezviska")> Priezviska = 0
     <Description("Čísla PP")> Čísla_PP = 1
     <Description("Rodného čísla")> Rodného_čísla = 2
+    <System.ComponentModel.Browsable(False)> ObdobieCisloZamestnanca = 4 ' 003 TlacakVykazySP: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> cisloZamestnanca = 5
+    <System.ComponentModel.Browsable(False)> RodneCisloZamestnanca = 6
+    <System.ComponentModel.Browsable(False)> cisloPracovnehoPomeru = 7
+    <System.ComponentModel.Browsable(False)> tedPrPriezviskoMeno = 8
+    <System.ComponentModel.Browsable(False)> tedCisloZamestnanca = 9
+    <System.ComponentModel.Browsable(False)> tedRodneCislo = 10
+    <System.ComponentModel.Browsable(False)> Cislo = 11
+    <System.ComponentModel.Browsable(False)> MenoZamestnanca = 12
 End Enum
 
 ''' <summary>
@@ -364,6 +383,8 @@ Public Enum enumTriedenieOSCZamestRC
     <Description("Priezviska")> Priezviska = 0
     <Description("OSČ")> OSČ = 1
     <Description("Rodného čísla")> Rodného_čísla = 2
+    <System.ComponentModel.Browsable(False)> PodpisuBezTitulov = 4 ' 003 TlacakVykazyZP: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> MenoZamestnanca = 5
 End Enum
 
 #Region "Mzdy"

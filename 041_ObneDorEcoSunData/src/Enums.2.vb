@@ -716,6 +716,10 @@ End Enum
 Public Enum eDruhPrehladu
     Riadny = 0
     Opravný = 1
+    <System.ComponentModel.Browsable(False)> PrehladUplnyRozpis = 3 ' 003 TlacakELDP: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> OpravnyRozpis = 4
+    <System.ComponentModel.Browsable(False)> dpKumulativny = 5
+    <System.ComponentModel.Browsable(False)> DU_I1b2018 = 6
 End Enum
 
 Public Enum eDruhPrilohy

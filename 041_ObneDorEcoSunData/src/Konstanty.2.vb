@@ -882,6 +882,7 @@ Public Enum eTypOdkialHbZapis
     Ine = 3
     ' Added for 014 (GridPrikazNaUhradu: an order header made for a group of the statement).
     SkupinaVypis = 4
+    <System.ComponentModel.Browsable(False)> IzTlac = 6 ' 003 TlacakPrevodnyPrikaz: another version's member, no counterpart here (s15 g003g)
 End Enum
 
 Public Enum eTypStavuProjektu

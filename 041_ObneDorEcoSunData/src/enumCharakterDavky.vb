@@ -15,6 +15,11 @@ Public Enum enumCharakterDavky
     Aditívna = 3
     <System.ComponentModel.Browsable(False)> ZalohovaDavka = 4 ' 003 TlacakRegistracneListyZP: another version's advance batch, its default when none is chosen
 
+    <System.ComponentModel.Browsable(False)> Riadna = 5 ' 003 TlacakPrevodnyPrikaz: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> RiadnaIIpolrok = 6
+    <System.ComponentModel.Browsable(False)> Bezne = 7
+    <System.ComponentModel.Browsable(False)> Nahradne = 8
+    <System.ComponentModel.Browsable(False)> Opravne = 9
 End Enum
 
 ''' <summary>

@@ -222,4 +222,26 @@ Public Enum enumDruhNepritomnosti
     <DC.OrderByValue(62)> MaterskaPrvaPomoc = 4872
     <DC.OrderByValue(63)> RehabilitacnyPobyt = 4873
     <DC.OrderByValue(64)> [Default] = 4874
+    <System.ComponentModel.Browsable(False)> OsetrovaneClena_Nemocenske = 4875 ' 003 TlacakELDP: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> ChorobaCLAZamestnanca_522 = 4876
+    <System.ComponentModel.Browsable(False)> PlatenePN_ModParagraf = 4877
+    <System.ComponentModel.Browsable(False)> PlatenePN_ModParagrafHodina = 4878
+    <System.ComponentModel.Browsable(False)> SvatokKrempy = 4879
+    <System.ComponentModel.Browsable(False)> StkNemocenske = 4880
+    <System.ComponentModel.Browsable(False)> Sviatok = 4881
+    <System.ComponentModel.Browsable(False)> PlneratoceRefundacioSocialnychNahrad = 4882
+    <System.ComponentModel.Browsable(False)> VychovneOpatreniaOSOPresRoboticiParagraf = 4883
+    <System.ComponentModel.Browsable(False)> PlnenieVerejPovinnostiSti = 4884
+    <System.ComponentModel.Browsable(False)> RepasoveMedziny = 4885
+    <System.ComponentModel.Browsable(False)> StatneSviatky = 4886
+    <System.ComponentModel.Browsable(False)> PN = 4887
+    <System.ComponentModel.Browsable(False)> PAMMaterskaPNNariadena = 4888
+    <System.ComponentModel.Browsable(False)> TlacivoPODNepritomnost = 4889
+    <System.ComponentModel.Browsable(False)> PlneUvolnenie = 4890
+    <System.ComponentModel.Browsable(False)> PNV = 4891
+    <System.ComponentModel.Browsable(False)> OP = 4892
+    <System.ComponentModel.Browsable(False)> TU = 4893
+    <System.ComponentModel.Browsable(False)> ULN_ques_nemocenske_davky = 4894
+    <System.ComponentModel.Browsable(False)> OSS = 4895
+    <System.ComponentModel.Browsable(False)> OSS45 = 4896
 End Enum

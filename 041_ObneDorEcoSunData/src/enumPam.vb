@@ -33,6 +33,8 @@ Public Enum enumDruhPracovnehoPomeru
     <System.ComponentModel.Browsable(False)> DOH2 = 206
     <System.ComponentModel.Browsable(False)> _80_NemocOsetSVPCud = 207
     <System.ComponentModel.Browsable(False)> RodicFingujuciakomZamestnavatel = 208
+    <System.ComponentModel.Browsable(False)> _Dohoda = 209 ' 003 TlacakELDP: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> VseobecnaDohoda = 210
 End Enum
 
 Public Enum enumPoznamkaPrikazu
@@ -48,6 +50,7 @@ End Enum
 Public Enum enumPoznamkaPrikazuSF
     <ObneDor.Fw.Data.DescriptionEN("No note")> Bez_poznámky
     <ObneDor.Fw.Data.DescriptionEN("Organization name")> Názov_organizácie
+    <System.ComponentModel.Browsable(False)> VlastnaOrganizacia = 3 ' 003 TlacakPrevodnyPrikaz: another version's member, no counterpart here (s15 g003g)
 End Enum
 
 ''' <summary>
@@ -189,6 +192,10 @@ Public Enum enumSkupinaPaska
     <ComponentModel.Description("Odvody a daň")> Odvody_dan = 30
     <ComponentModel.Description("Informácie")> Informacie = 40
     <ComponentModel.Description("Cena práce")> Cena_prace = 50
+    <System.ComponentModel.Browsable(False)> HrubaMzda = 51 ' 003 TlacakVyplatnePasky: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> OstatneUdaje = 52
+    <System.ComponentModel.Browsable(False)> Zrazky = 53
+    <System.ComponentModel.Browsable(False)> NezdanitelneCasti = 54
 End Enum
 
 ''' <summary>
@@ -274,6 +281,11 @@ Public Enum enumDruhSmeny
     Poobedňajšia_smena
     Nočná_smena
     Denná_smena
+    <System.ComponentModel.Browsable(False)> Dopoludnia = 6 ' 003 TlacakELDP: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> PSPOPOZ8 = 7
+    <System.ComponentModel.Browsable(False)> DopoludniaLegacy = 8
+    <System.ComponentModel.Browsable(False)> DopoludniaZkracena = 9
+    <System.ComponentModel.Browsable(False)> Undefined = 10
 End Enum
 
 ''' <summary>
@@ -304,6 +316,7 @@ Public Enum enumPohlavie
     Muž = 1
     <ObneDor.Fw.Data.DescriptionEN("Woman")>
     Žena
+    <System.ComponentModel.Browsable(False)> Ziadne = 3 ' 003 TlacakStatistiky: another version's member, no counterpart here (s15 g003g)
 End Enum
 
 
@@ -394,6 +407,10 @@ Public Enum enumSposobStravovania
     <ComponentModel.Description("Finančný príspevok")> Finančný_príspevok
     <ComponentModel.Description("Elektronická stravovacia karta")> Elektronická_stravovacia_karta
     <ComponentModel.Description("Vlastné stravovacie zariadenie ")> Vlastne_stravovacie_zariadenie
+    <System.ComponentModel.Browsable(False)> NormalnojedlielMojeStravy = 5 ' 003 TlacakPrehladyPam: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> TabletkyVianočnéPoukazky = 6
+    <System.ComponentModel.Browsable(False)> Strava_prispevok = 7
+    <System.ComponentModel.Browsable(False)> Preukaz_Gastro_karta = 8
 End Enum
 
 ''' <summary>
@@ -468,6 +485,8 @@ Public Enum enumKategoriaCinnostPam
     <ComponentModel.Description("72 - THP nevýrobná činnosť")> THP_nevýrobná_činnosť = 6
     <ComponentModel.Description("22 - THP zamestnanci")> THP_zamestnanci = 7
     <ComponentModel.Description("41 - Učni")> Učni = 8
+    <System.ComponentModel.Browsable(False)> Zakladna_cinnost = 9 ' 003 TlacakELDP: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> Ziadne = 10
 End Enum
 
 ''' <summary>
@@ -513,6 +532,22 @@ Public Enum enumDruhPamUhrady
     <ComponentModel.Description("Elektronická stravovacia karta")>
     <ObneDor.Fw.Data.DescriptionEN("Electronic meal card")>
     GastroKarta = 220
+    <System.ComponentModel.Browsable(False)> UcetMzdyTlacDoPrevodnehoPrikazu = 221 ' 003 TlacakPrevodnyPrikaz: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> SocialnaMaximalnyVymerBezNep = 222
+    <System.ComponentModel.Browsable(False)> ExekucieInformativny = 223
+    <System.ComponentModel.Browsable(False)> DoplnkoveDochodkSporenie = 224
+    <System.ComponentModel.Browsable(False)> DoplnkoveDochodkSOLLATRA = 225
+    <System.ComponentModel.Browsable(False)> OdborovyPoplatok = 226
+    <System.ComponentModel.Browsable(False)> SocFond = 227
+    <System.ComponentModel.Browsable(False)> PreddavokNaDanZPrijmuZPrac = 228
+    <System.ComponentModel.Browsable(False)> ZdravPoistovne = 229
+    <System.ComponentModel.Browsable(False)> Dividendy = 230
+    <System.ComponentModel.Browsable(False)> Socialne_MVPP = 231
+    <System.ComponentModel.Browsable(False)> Socialne_VPP = 232
+    <System.ComponentModel.Browsable(False)> Dochodok2 = 233
+    <System.ComponentModel.Browsable(False)> Zaloha_MZ = 234
+    <System.ComponentModel.Browsable(False)> PrispevokNaStravu_Zaloha = 235
+    <System.ComponentModel.Browsable(False)> PrispevokNaGastroKartu_Zaloha = 236
 End Enum
 
 ''' <summary>

@@ -145,7 +145,7 @@ Partial Public Class TlacakELDP
     ''' </summary>
     Private Sub BEnumGridLookUpEditDruhVykazu_EditValueChanged(sender As Object, e As EventArgs) Handles BEnumGridLookUpEditDruhVykazu.EditValueChanged
         If oTlacakTree.Index = 304 Then
-            If CInt(Me.BEnumGridLookUpEditDruhVykazu.EditValue) = eDruhHlasenia.opravne_hlasenie Then
+            If CInt(Me.BEnumGridLookUpEditDruhVykazu.EditValue) = eDruhHlasenia.opravné Then
                 Me.LayoutControlItemOpravnyDatum.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             Else
                 Me.LayoutControlItemOpravnyDatum.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never

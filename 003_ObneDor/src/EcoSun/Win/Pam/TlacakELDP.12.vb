@@ -132,7 +132,7 @@ Partial Public Class TlacakELDP
             Exit Sub
         End If
 
-        If XZdravotnyStav = enumZdravotnyStav.ZamestnanecSDoslouzenim Or XZdravotnyStav = enumZdravotnyStav.UbezpecenecDovrsil2OrokPredNavrhovanouVP Then
+        If XZdravotnyStav = enumZdravotnyStav.Poberateľ_výsluhového_dôchodku Or XZdravotnyStav = enumZdravotnyStav.UbezpecenecDovrsil2OrokPredNavrhovanouVP Then
             rozsahZP = "0"
             in_rozsahSP(0) = "0"
             in_rozsahSP(2) = "0"
@@ -140,7 +140,7 @@ Partial Public Class TlacakELDP
             Exit Sub
         End If
 
-        If XZdravotnyStav = enumZdravotnyStav.ZamestnanecSDoslouzeniemDovrsilDochodkovyVek Then
+        If XZdravotnyStav = enumZdravotnyStav.Poberateľ_výsluhového_dôchodku_dovŕšil_dôchodkový_vek Then
             ' A "|" is appended so the type code must end exactly at a list separator. For
             ' example, "ZECD1" is tested as "ZECD1|". For these types sickness insurance stays on.
             If Not IsNothing(in_param.DruhRLFO) AndAlso "ZECD2|,ZECD1|".Contains(in_param.DruhRLFO.TypZamestnancaSP & "|") Then

@@ -37,4 +37,10 @@ Namespace EcoSun.Win.Pam
         <Browsable(False)> tlacak16PAM_Win_PAM_ZDRAVOTNEPOISTOVNE = 90211
         <Browsable(False)> tlacak16PAM_Win_PAM_POISTOVNA = 90212
     End Enum
+    ''' <summary>Which insurance reports DatoveFunkciePAM.NastavNacitanieVykazov marks for recalculation (its lKtoreVykazy:
+    ''' 2 = social insurance, regular income; 4 = social insurance, irregular income), as TlacakVykazySP passes them.</summary>
+    Public Enum eRezimNacitaniaVykazu
+        VPP = 2
+        VPPnepravidelny = 4
+    End Enum
 End Namespace

@@ -94,7 +94,7 @@ Namespace EcoSun.Win.Pam
             ' Health insurance owed = employee share + employer share + top-up to the minimum for
             ' the employee. For example, 400 + 1000 + 20 = 1420.
             Dim ldZpSpolu = CDec(Uow.Evaluate(Of tPamMzdyVypocet)(CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocet.ZdravotnePoistenieZamestnanec)}+{NameOf(tPamMzdyVypocet.ZdravotnePoistenieZamestnavatel)}+{NameOf(tPamMzdyVypocet.DopocetDoMinPreZPZnec)})"), lCriteriaBase))
-            Dim ldZpPredplatene = CDec(Uow.Evaluate(Of tPrikazPolozka)(CriteriaOperator.Parse($"Sum({NameOf(tPrikazPolozka.Ciastka)})"), GroupOperator.Combine(GroupOperatorType.And, lCriteriaBaseHS, CriteriaOperator.Parse(NameOf(tPrikazPolozka.DruhPamUhrady) & " = ?", enumDruhPamUhrady.Zdravotne))))
+            Dim ldZpPredplatene = CDec(Uow.Evaluate(Of tPrikazPolozka)(CriteriaOperator.Parse($"Sum({NameOf(tPrikazPolozka.Ciastka)})"), GroupOperator.Combine(GroupOperatorType.And, lCriteriaBaseHS, CriteriaOperator.Parse(NameOf(tPrikazPolozka.DruhPamUhrady) & " = ?", enumDruhPamUhrady.Zdravotné))))
             If (ldZpSpolu - ldZpPredplatene) > 0 Then
                 BCalcEditZdravotne.EditValue = ldZpSpolu - ldZpPredplatene
                 BCheckEditZdravotne.Checked = True
@@ -110,7 +110,7 @@ Namespace EcoSun.Win.Pam
             End If
 
             Dim ldZpZamestnanecDividendy = CDec(Uow.Evaluate(Of tPamMzdyVypocet)(CriteriaOperator.Parse("Sum(" & NameOf(tPamMzdyVypocet.ZdravotnePoistenieZamestnanecDividendy) & ")"), lCriteriaBase))
-            Dim ldZpPredplateneDividendy = CDec(Uow.Evaluate(Of tPrikazPolozka)(CriteriaOperator.Parse("Sum(" & NameOf(tPrikazPolozka.Ciastka) & ")"), GroupOperator.Combine(GroupOperatorType.And, lCriteriaBaseHS, CriteriaOperator.Parse(NameOf(tPrikazPolozka.DruhPamUhrady) & " = ?", enumDruhPamUhrady.ZdravotnePoistenieZDividend))))
+            Dim ldZpPredplateneDividendy = CDec(Uow.Evaluate(Of tPrikazPolozka)(CriteriaOperator.Parse("Sum(" & NameOf(tPrikazPolozka.Ciastka) & ")"), GroupOperator.Combine(GroupOperatorType.And, lCriteriaBaseHS, CriteriaOperator.Parse(NameOf(tPrikazPolozka.DruhPamUhrady) & " = ?", enumDruhPamUhrady.Zdravotné_dividendy))))
             If (ldZpZamestnanecDividendy - ldZpPredplateneDividendy) > 0 Then
                 BCalcEditDividendy.EditValue = ldZpZamestnanecDividendy - ldZpPredplateneDividendy
                 BCheckEditZpDividendy.Checked = True
@@ -148,7 +148,7 @@ Namespace EcoSun.Win.Pam
             ' This is the same call as the regular social insurance total, but with the last
             ' argument True. It is matched against payments of kind SocialneNepravidelny.
             Dim lCelkoveSocNepravidelnyPrac = Data.DatoveFunkciePAM.PoistneSpoluSocialnaPoistovna(Uow, lMesiac, lRok, lCriteriaPracovnyPomerParametreHS, True)
-            Dim lSocialneNepravidelnyPredplatene = CDec(Uow.Evaluate(Of tPrikazPolozka)(CriteriaOperator.Parse("Sum(" & NameOf(tPrikazPolozka.Ciastka) & ")"), GroupOperator.Combine(GroupOperatorType.And, lCriteriaBaseHS, CriteriaOperator.Parse(NameOf(tPrikazPolozka.DruhPamUhrady) & " = ?", enumDruhPamUhrady.SocialneNepravidelny))))
+            Dim lSocialneNepravidelnyPredplatene = CDec(Uow.Evaluate(Of tPrikazPolozka)(CriteriaOperator.Parse("Sum(" & NameOf(tPrikazPolozka.Ciastka) & ")"), GroupOperator.Combine(GroupOperatorType.And, lCriteriaBaseHS, CriteriaOperator.Parse(NameOf(tPrikazPolozka.DruhPamUhrady) & " = ?", enumDruhPamUhrady.Sociálne_nepravidelný))))
             BCalcEditSocialnaVPP.EditValue = lCelkoveSocNepravidelnyPrac
             If (lCelkoveSocNepravidelnyPrac - lSocialneNepravidelnyPredplatene) > 0 Then
                 BCalcEditSocialnaVPP.EditValue = lCelkoveSocNepravidelnyPrac - lSocialneNepravidelnyPredplatene

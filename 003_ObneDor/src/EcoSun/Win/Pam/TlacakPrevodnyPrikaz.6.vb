@@ -35,7 +35,7 @@ Namespace EcoSun.Win.Pam
                     ' Each due-minus-paid difference is clamped at zero before it is added, so an
                     ' overpayment never offsets another amount. Example: due 100, paid 120 gives
                     ' 0, not -20.
-                    ZdAsum += Math.Max(0, VratDanZaGenerovaneHS() - CDec(GetUhradene(Guid.Empty, lMesiac, lRok, enumDruhPamUhrady.Dan)))
+                    ZdAsum += Math.Max(0, VratDanZaGenerovaneHS() - CDec(GetUhradene(Guid.Empty, lMesiac, lRok, enumDruhPamUhrady.Daň)))
 
                     For Each lZdrpois_A As tZdravPoistovna In (New XPQuery(Of tZdravPoistovna)(Uow)).ToList
                         ZdFsum += Math.Max(0, CDec(VratCiastkuZdravotne(lZdrpois_A.Oid, lMesiac, lRok, DajZoznamGenerovanehoHS, False)) - CDec(GetUhradene(lZdrpois_A.Oid, lMesiac, lRok, enumDruhPamUhrady.ZdravPoistovne)))
@@ -51,7 +51,7 @@ Namespace EcoSun.Win.Pam
                     ' each deduction once when several archive rows point to it.
                     For Each lPamzrazky_A As tPamZrazky In (New XPQuery(Of tPamZrazkyArchiv)(Uow)).Where(Function(archiv) archiv.Mesiac = lMesiac AndAlso archiv.Rok = lRok).Select(Function(archiv) archiv.Zrazky).ToList.Distinct.ToList
 
-                        ZraSum += Math.Max(0, CDec(VratCiastkuZrazky(lPamzrazky_A.Oid, lMesiac, lRok, DajZoznamGenerovanehoHS)) - CDec(GetUhradene(lPamzrazky_A.Oid, lMesiac, lRok, enumDruhPamUhrady.Zrazky)))
+                        ZraSum += Math.Max(0, CDec(VratCiastkuZrazky(lPamzrazky_A.Oid, lMesiac, lRok, DajZoznamGenerovanehoHS)) - CDec(GetUhradene(lPamzrazky_A.Oid, lMesiac, lRok, enumDruhPamUhrady.Zrážky)))
                     Next
 
                     For Each ldds_A As tDDS In (New XPQuery(Of tDDS)(Uow)).ToList
@@ -66,7 +66,7 @@ Namespace EcoSun.Win.Pam
                     Next
                     ' The social fund is totalled only when its account is configured.
                     If PamNastaveniaGlobal.UcetSocFondu IsNot Nothing Then
-                        SocFondSum += Math.Max(0, CDec(VratCiastkuSocialnyFond(lMesiac, lRok, False)) - CDec(GetUhradene(PamNastaveniaGlobal.Oid, lMesiac, lRok, enumDruhPamUhrady.SocialnyFond)))
+                        SocFondSum += Math.Max(0, CDec(VratCiastkuSocialnyFond(lMesiac, lRok, False)) - CDec(GetUhradene(PamNastaveniaGlobal.Oid, lMesiac, lRok, enumDruhPamUhrady.Sociálny_fond)))
 
                     End If
                 Next

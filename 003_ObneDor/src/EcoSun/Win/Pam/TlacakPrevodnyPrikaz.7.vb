@@ -22,7 +22,7 @@ Partial Public Class TlacakPrevodnyPrikaz
                             .PoznamkaHodnota = String.Format("DDS - {0}", c.Nazov),
                             .Ucel = String.Format("DDS - {0}/{1}", lMesiac, lRok),
                             .Ciastka = VratCiastkuDDS(c.Oid, lMesiac, lRok),
-                            .Uhradene = GetUhradene(c.Oid, lMesiac, lRok, enumDruhPamUhrady.PrevodDds),
+                            .Uhradene = GetUhradene(c.Oid, lMesiac, lRok, enumDruhPamUhrady.DDS),
                             .HlUcet = c.HlavnyUcet, .Mesiac = lMesiac,
                             .Rok = lRok,
                             .Zamestnanec = String.Empty,
@@ -42,7 +42,7 @@ Partial Public Class TlacakPrevodnyPrikaz
             End If
             ' Only the unpaid rest goes on the order: 120 due with 80 already paid gives a line of
             ' 40.
-            PridajRiadokDoPrikazu(lPolozkyPrikazu, lHlavickaPrikazu, lPocitadlo, enumDruhPamUhrady.PrevodDds, dds.Ciastka - dds.Uhradene, dds.HlUcet, dds.Konstantny, dds.VariabilnyHodnota, dds.SpecifickyHodnota, dds.Mesiac, dds.Rok, dds.Oid, lGenerovaneHS, dds.PoznamkaHodnota, dds.Ucel, dds.Nazov)
+            PridajRiadokDoPrikazu(lPolozkyPrikazu, lHlavickaPrikazu, lPocitadlo, enumDruhPamUhrady.DDS, dds.Ciastka - dds.Uhradene, dds.HlUcet, dds.Konstantny, dds.VariabilnyHodnota, dds.SpecifickyHodnota, dds.Mesiac, dds.Rok, dds.Oid, lGenerovaneHS, dds.PoznamkaHodnota, dds.Ucel, dds.Nazov)
             ' The counter is the same field the SOLLATRA pass uses, so numbering continues across both
             ' fund types, and it only moves when a line is added.
             lPocitadlo += 1
@@ -62,7 +62,7 @@ Partial Public Class TlacakPrevodnyPrikaz
                             .PoznamkaHodnota = String.Format("SOLLATRA - {0}", c.Nazov),
                             .Ucel = String.Format("SOLLATRA - {0}/{1}", lMesiac, lRok),
                             .Ciastka = VratCiastkuSOLLATRA(c.Oid, lMesiac, lRok, False),
-                            .Uhradene = GetUhradene(c.Oid, lMesiac, lRok, enumDruhPamUhrady.PrevodSollatra),
+                            .Uhradene = GetUhradene(c.Oid, lMesiac, lRok, enumDruhPamUhrady.SOLLATRA),
                             .HlUcet = c.HlavnyUcet, .Mesiac = lMesiac,
                             .Rok = lRok,
                             .Zamestnanec = String.Empty,
@@ -75,7 +75,7 @@ Partial Public Class TlacakPrevodnyPrikaz
             End If
             ' Zero or overpaid remainders add no line and get the same warning as the DDS pass.
             If sollatra.Ciastka - sollatra.Uhradene > 0 Then
-                PridajRiadokDoPrikazu(lPolozkyPrikazu, lHlavickaPrikazu, lPocitadlo, enumDruhPamUhrady.PrevodSollatra, sollatra.Ciastka - sollatra.Uhradene, sollatra.HlUcet, sollatra.Konstantny, sollatra.VariabilnyHodnota, sollatra.SpecifickyHodnota, sollatra.Mesiac, sollatra.Rok, sollatra.Oid, lGenerovaneHS, sollatra.PoznamkaHodnota, sollatra.Ucel, sollatra.Nazov)
+                PridajRiadokDoPrikazu(lPolozkyPrikazu, lHlavickaPrikazu, lPocitadlo, enumDruhPamUhrady.SOLLATRA, sollatra.Ciastka - sollatra.Uhradene, sollatra.HlUcet, sollatra.Konstantny, sollatra.VariabilnyHodnota, sollatra.SpecifickyHodnota, sollatra.Mesiac, sollatra.Rok, sollatra.Oid, lGenerovaneHS, sollatra.PoznamkaHodnota, sollatra.Ucel, sollatra.Nazov)
                 lPocitadlo += 1
             Else
                 lInfoList.PridajRiadok(String.Format("Starobné dôchodkové sporenie: {0}", sollatra.Nazov), " už má vygenerovaný prevodný príkaz!", EnumObrazok.Varovanie)

@@ -206,7 +206,7 @@ Partial Public Class TlacakStatistiky
                 lRiadokVykazu.Tab5_3 = Math.Round(lVyp(0), 0, MidpointRounding.AwayFromZero)
 
                 'za ženy koncom mesiaca
-                DatoveFunkciePAM.NacitajStatistikuPoctyZamestnancov(Uow, lVyp, dKoniec, dKoniec, Strediska, enumPohlavie.Zena, False, enumKategoriaCinnostPam.Ziadne, False, doplnkovyKod)
+                DatoveFunkciePAM.NacitajStatistikuPoctyZamestnancov(Uow, lVyp, dKoniec, dKoniec, Strediska, enumPohlavie.Žena, False, enumKategoriaCinnostPam.Ziadne, False, doplnkovyKod)
                 lRiadokVykazu.Tab5_4 = Math.Round(lVyp(0), 0, MidpointRounding.AwayFromZero)
 
                 'Za invalidnych konckom obdobia 

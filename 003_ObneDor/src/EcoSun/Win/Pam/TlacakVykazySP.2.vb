@@ -70,7 +70,7 @@ Partial Public Class TlacakVykazySP
         MyBase.SetParams(BEnumGridLookUpEditTriedenie, Nothing, Nothing, GetType(enumTriedenieCisloZamestRC))
         ' Default sort is by period, then employee number.
         BEnumGridLookUpEditTriedenie.EditValue = enumTriedenieCisloZamestRC.ObdobieCisloZamestnanca
-        TypTlacenia = ESTypTlacenia.VykazCerpaniaMzdovychPros 'XtraReportVykazCerpaniaMzdovychProstriedkov
+        TypTlacenia = eTypTlaceniaTlacak.Report 'XtraReportVykazCerpaniaMzdovychProstriedkov
 
         ' The temp folder is the default shared by all users, not a per-user folder.
         tempDirectory = AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.TempDir, EnumDefDir.AllUsers)

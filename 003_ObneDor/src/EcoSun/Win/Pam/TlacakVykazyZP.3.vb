@@ -45,7 +45,7 @@ Partial Class TlacakVykazyZP
     Public Overloads Overrides Function Validator() As Boolean
         ' From the Pracovna group only the base validation applies. Elsewhere month and year must
         ' be non-zero.
-        If OdkialTlacim = Nastavtlac.eGroupNastavenieTlace.Pracovna Then
+        If OdkialTlacim = eGroupNastavenieTlace.Pracovna Then
             Return MyBase.Validator()
         End If
         ' CInt of an empty EditValue gives 0, so a blank field is rejected the same way as zero.

@@ -39,14 +39,14 @@ Partial Public Class TlacakVykazyZP
 
                         If DataSpolFun.MaHodnotu(BEnumGridLookUpEditTriedenie.EditValue) Then
                             Select Case CType(BEnumGridLookUpEditTriedenie.EditValue, enumTriedenieOSCZamestRC)
-                                Case enumTriedenieOSCZamestRC.OSC
+                                Case enumTriedenieOSCZamestRC.OSČ
                                     lSort.Add(New DevExpress.Xpo.SortProperty(String.Format("{0}.{1}", "Zamestnanec", "OSC"), DevExpress.Xpo.DB.SortingDirection.Ascending))
                                 Case enumTriedenieOSCZamestRC.MenoZamestnanca
                                     lSort.Add(New DevExpress.Xpo.SortProperty(String.Format("{0}.{1}", "Zamestnanec", "PriezviskoMenoTitul"), DevExpress.Xpo.DB.SortingDirection.Ascending))
                                     ' The personal number breaks ties between employees with the
                                     ' same name.
                                     lSort.Add(New DevExpress.Xpo.SortProperty(String.Format("{0}.{1}", "Zamestnanec", "OSC"), DevExpress.Xpo.DB.SortingDirection.Ascending))
-                                Case enumTriedenieOSCZamestRC.RodneCislo
+                                Case enumTriedenieOSCZamestRC.Rodného_čísla
                                     lSort.Add(New DevExpress.Xpo.SortProperty(String.Format("{0}.{1}", "Zamestnanec", "RodneCislo"), DevExpress.Xpo.DB.SortingDirection.Ascending))
                             End Select
                         Else
@@ -267,7 +267,7 @@ Partial Public Class TlacakVykazyZP
                     Case enumTriedenieCisloZamestRC.MenoZamestnanca
                         lSort.Add(New DevExpress.Xpo.SortProperty("PracPomer.Zamestnanec.PriezviskoMenoTitul", DevExpress.Xpo.DB.SortingDirection.Ascending))
                         lSort.Add(New DevExpress.Xpo.SortProperty("PracPomer.Cislo", DevExpress.Xpo.DB.SortingDirection.Ascending))
-                    Case enumTriedenieCisloZamestRC.RodneCislo
+                    Case enumTriedenieCisloZamestRC.Rodného_čísla
                         lSort.Add(New DevExpress.Xpo.SortProperty("PracPomer.Zamestnanec.RodneCislo", DevExpress.Xpo.DB.SortingDirection.Ascending))
                 End Select
             Else

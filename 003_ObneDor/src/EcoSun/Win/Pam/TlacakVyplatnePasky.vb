@@ -54,7 +54,7 @@ Public Class TlacakVyplatnePasky
 
         InitializeComponent()
         BImageComboBoxEditTriedenie.SetParams(Nothing, Nothing, GetType(enumTriedeniePriemery), False)
-        BImageComboBoxEditTriedenie.EditValue = enumTriedeniePriemery.HSCisloPP
+        BImageComboBoxEditTriedenie.EditValue = enumTriedeniePriemery.HS_ČíslaPP
         TypTlacenia = eTypTlaceniaTlacak.Tlac
         uow = New UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
     End Sub
@@ -372,13 +372,13 @@ Public Class TlacakVyplatnePasky
                 ' Sorting by centre uses HSVyplMiesto, while the centre filter uses HS.Nazov. Any
                 ' other enum value adds no sort.
                 Select Case CType(BImageComboBoxEditTriedenie.EditValue, enumTriedeniePriemery)
-                    Case enumTriedeniePriemery.CisloPP
+                    Case enumTriedeniePriemery.ČíslaPP
                         poradieKriterium = String.Format("{0}.{1}", NameOf(tPamMzdyVypocet.PracPomer), NameOf(tPamPracovnyPomer.Cislo))
                         lSorting.Add(New SortProperty(poradieKriterium, DevExpress.Xpo.DB.SortingDirection.Ascending))
-                    Case enumTriedeniePriemery.Priezvisko
+                    Case enumTriedeniePriemery.Priezviska
                         poradieKriterium = String.Format("{0}.{1}.{2}", NameOf(tPamMzdyVypocet.PracPomer), NameOf(tPamPracovnyPomer.Zamestnanec), NameOf(tOsoba.Priezvisko))
                         lSorting.Add(New SortProperty(poradieKriterium, DevExpress.Xpo.DB.SortingDirection.Ascending))
-                    Case enumTriedeniePriemery.HSCisloPP
+                    Case enumTriedeniePriemery.HS_ČíslaPP
                         poradieKriterium = String.Format("{0}.{1}.{2}", NameOf(tPamMzdyVypocet.PracPomer), NameOf(tPamPracovnyPomer.Parametre), NameOf(tPPParametre.HSVyplMiesto))
                         lSorting.Add(New SortProperty(poradieKriterium, DevExpress.Xpo.DB.SortingDirection.Ascending))
                         poradieKriterium = String.Format("{0}.{1}", NameOf(tPamMzdyVypocet.PracPomer), NameOf(tPamPracovnyPomer.Cislo))
@@ -797,7 +797,7 @@ Public Class TlacakVyplatnePasky
     ''' </summary>
     Public Overrides Function Tlac(odkial As eGroupNastavenieTlace, cotlacim As eTypTlace) As Boolean
         If oTlacakTree.ParentIndex = IndexPokladnicneDokladyVyplat Then
-            If cotlacim = eTypTlace.Designer OrElse cotlacim = eTypTlace.Export Then
+            If cotlacim = eTypTlace.Designer OrElse cotlacim = eTypTlace.ExportTo Then
                 Vystraha("Designer nie je pre voľbu, ktorá vytvára pokladničné doklady, dostupný.")
                 Return False
             ElseIf MyBase.Tlac(odkial, cotlacim) AndAlso PripravPokladnicneDokladyVyplat() Then

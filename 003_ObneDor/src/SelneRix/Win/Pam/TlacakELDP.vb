@@ -75,8 +75,8 @@ Partial Public Class TlacakELDP
                                                                       enumDruhNepritomnosti.OP,
                                                                       enumDruhNepritomnosti.TU,
                                                                       enumDruhNepritomnosti.PN,
-                                                                      enumDruhNepritomnosti.Materska,
-                                                                      enumDruhNepritomnosti.Rodicovska)
+                                                                      enumDruhNepritomnosti.Materské,
+                                                                      enumDruhNepritomnosti.Rodičovská_dovolenka)
             Else
                 ' Seven placeholders take seven values: the year plus six absence kinds.
                 lCriteriaOperator = CriteriaOperator.Parse(String.Format("{0}=? 
@@ -131,8 +131,8 @@ Partial Public Class TlacakELDP
                                                                       enumDruhNepritomnosti.OP,
                                                                       enumDruhNepritomnosti.TU,
                                                                       enumDruhNepritomnosti.PN,
-                                                                      enumDruhNepritomnosti.Materska,
-                                                                      enumDruhNepritomnosti.Rodicovska)
+                                                                      enumDruhNepritomnosti.Materské,
+                                                                      enumDruhNepritomnosti.Rodičovská_dovolenka)
             Else
                 ' Nine placeholders take nine values: the year plus eight absence kinds.
                 lCriteriaOperator = CriteriaOperator.Parse(String.Format("{0}=? 
@@ -160,8 +160,8 @@ Partial Public Class TlacakELDP
                                                                       enumDruhNepritomnosti.PNV,
                                                                       enumDruhNepritomnosti.OP,
                                                                       enumDruhNepritomnosti.TU,
-                                                                      enumDruhNepritomnosti.Materska,
-                                                                      enumDruhNepritomnosti.Rodicovska)
+                                                                      enumDruhNepritomnosti.Materské,
+                                                                      enumDruhNepritomnosti.Rodičovská_dovolenka)
             End If
 
         End If
@@ -290,8 +290,8 @@ Partial Public Class TlacakELDP
 
         ' The listed disability statuses select the reduced rate for every fund.
         Select Case lPracPomer.Zamestnanec.PamKmenParametre.ZdravotnyStav
-            Case enumZdravotnyStav.Invalidny_nad_40_percent,
-                enumZdravotnyStav.Invalidny_nad_70_percent,
+            Case enumZdravotnyStav.Invalidný_dôchodca_40_70_percent,
+                enumZdravotnyStav.Invalidný_dôchodca_nad_70_percent,
                 enumZdravotnyStav.Invalidny_tretieho_stupna_status,
                 enumZdravotnyStav.Invalidny_prveho_alebo_druheho_stupna_status,
                 UPtel
@@ -333,8 +333,8 @@ Partial Public Class TlacakELDP
         If Not lPercenta Is Nothing Then
             If lPP.Parametre.DruhRLFO.TypZamestnancaSPcislo <> PFPtel Then
                 Select Case lPP.Zamestnanec.PamKmenParametre.ZdravotnyStav
-                    Case enumZdravotnyStav.Invalidny_nad_40_percent,
-                         enumZdravotnyStav.Invalidny_nad_70_percent,
+                    Case enumZdravotnyStav.Invalidný_dôchodca_40_70_percent,
+                         enumZdravotnyStav.Invalidný_dôchodca_nad_70_percent,
                          enumZdravotnyStav.Invalidny_tretieho_stupna_status,
                          enumZdravotnyStav.Invalidny_prveho_alebo_druheho_stupna_status,
                          UPtel

@@ -405,9 +405,9 @@ Public Class TlacakPracovnePomery
                                     lpriloha(0) = New System.IO.FileInfo(System.IO.Path.Combine(Me.Uow.AplikaciaData.Cesty.TempAplikacia, "OsobnyDotaznik.xlsx"))
                                     ' The flag is set on MailySelneRix itself, not on an instance,
                                     ' so it is turned on just around this send and reset after it.
-                                    ecoData.MailySelneRix.zobrazitPredOdoslanim = True
-                                    ecoData.MailySelneRix.Posli(Me.BTextEditEmail.EditValue.ToString, String.Empty, String.Empty, "Osobný dotazník", lobsahMaily, eMailyFormatTela.text, eMailySposobOdoslania.priamoMapi, lpriloha)
-                                    ecoData.MailySelneRix.zobrazitPredOdoslanim = False
+                                    ecoData.MailyEcoSun.zobrazitPredOdoslanim = True
+                                    ecoData.MailyEcoSun.Posli(Me.BTextEditEmail.EditValue.ToString, String.Empty, String.Empty, "Osobný dotazník", lobsahMaily, eMailyFormatTela.text, eMailySposobOdoslania.priamoMapi, lpriloha)
+                                    ecoData.MailyEcoSun.zobrazitPredOdoslanim = False
                                 Else
                                     Info.Vystraha("Zaslanie dokumentu je možné zadaním e-mail adresy a hesla!")
                                 End If
@@ -466,7 +466,7 @@ Public Class TlacakPracovnePomery
     ''' in_Subor must already exist, because it is read into the attachment.
     ''' </summary>
     Private Sub SpracujSuborInformacie(itmPracPomer As tPamPracovnyPomer, in_SuborHeslo As String, in_Subor As String, in_AplikaciaData As pamData.AplikaciaDataEcosun)
-        Using lUOW As New pamData.UnitOfWorkSelneRix(in_AplikaciaData)
+        Using lUOW As New pamData.UnitOfWorkEcoSun(in_AplikaciaData)
 
             Dim lPracPomer As tPamPracovnyPomer = lUOW.FindObject(Of tPamPracovnyPomer)(CriteriaOperator.Parse(String.Format("{0}=?", "Oid"), itmPracPomer.Oid))
             If Me.BCheckEditPripojitPrilohu.Checked Then
@@ -503,11 +503,11 @@ Public Class TlacakPracovnePomery
 
             Dim lTextMailu As String = "Písomná informácia k pracovnému pomeru." & vbCrLf & "Organizácia : " & organizacia?.Nazov
             Dim lPredmetMailu As String = "Informácia k PP"
-            ecoData.MailySelneRix.zobrazitPredOdoslanim = True
-            ecoData.MailySelneRix.Posli(lPracPomer.Zamestnanec.MailZamestnanca.Cislo, String.Empty, String.Empty,
+            ecoData.MailyEcoSun.zobrazitPredOdoslanim = True
+            ecoData.MailyEcoSun.Posli(lPracPomer.Zamestnanec.MailZamestnanca.Cislo, String.Empty, String.Empty,
                                           lPredmetMailu, lTextMailu, Fw.Base.eMailyFormatTela.text,
                                           Fw.Base.eMailySposobOdoslania.priamoMapi, lPriloha2)
-            ecoData.MailySelneRix.zobrazitPredOdoslanim = False
+            ecoData.MailyEcoSun.zobrazitPredOdoslanim = False
         End Using
     End Sub
 
@@ -615,11 +615,11 @@ Public Class TlacakPracovnePomery
         ' The period is shown as "period/year" in the mail text.
         Dim lTextMailu As String = "Vaša výplatná listina za obdobie : " & Me.AplikaciaData.ROT.Obdobie.ToString & "/" & Me.AplikaciaData.ROT.AppRok.Rok & vbCrLf & "Organizácia : " & organizacia?.Nazov
         Dim lPredmetMailu As String = "Výplatná listina"
-        ecoData.MailySelneRix.zobrazitPredOdoslanim = True
-        ecoData.MailySelneRix.Posli(email, String.Empty, String.Empty,
+        ecoData.MailyEcoSun.zobrazitPredOdoslanim = True
+        ecoData.MailyEcoSun.Posli(email, String.Empty, String.Empty,
                                       lPredmetMailu, lTextMailu, Fw.Base.eMailyFormatTela.text,
                                       Fw.Base.eMailySposobOdoslania.priamoMapi, lPriloha2)
-        ecoData.MailySelneRix.zobrazitPredOdoslanim = False
+        ecoData.MailyEcoSun.zobrazitPredOdoslanim = False
     End Sub
 
     ''' <summary>
@@ -629,7 +629,7 @@ Public Class TlacakPracovnePomery
     Public Overrides Sub PoShowGroup()
         If Not Me.UzInitializoval Then
             MyBase.PoShowGroup()
-            Uow = New ecoData.UnitOfWorkSelneRix(Me.oAplikaciaWin.AplikaciaData)
+            Uow = New ecoData.UnitOfWorkEcoSun(Me.oAplikaciaWin.AplikaciaData)
             If oTlacakTree.Index = 118 Then
                 Me.LayoutStredisko.Visibility = Utils.LayoutVisibility.Always
             Else

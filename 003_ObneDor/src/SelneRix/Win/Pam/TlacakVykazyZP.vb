@@ -60,7 +60,7 @@ Partial Public Class TlacakVykazyZP
                         ' already had.
                         lZdravPoistovna = retypeclass.Nastavenia.Global.VlastnaOrganizacia
                         If Not IsNothing(lZdravPoistovna) Then
-                            If lZdravPoistovna.PravnySubjekt = EnumPravnySubjekt.FO Then
+                            If lZdravPoistovna.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
                                 parentTlacakParam.objtParametreReport.Parameter3 = "FO"
                             Else
                                 parentTlacakParam.objtParametreReport.Parameter3 = "PO"
