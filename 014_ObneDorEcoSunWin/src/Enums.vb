@@ -132,6 +132,7 @@ Public Enum eGroupNastavenieTlace
     <System.ComponentModel.Browsable(False)> Rezim_Tlac = Nedefinovane
     <System.ComponentModel.Browsable(False)> Tlacidla = Nedefinovane
     <System.ComponentModel.Browsable(False)> TlacidlaVOknePrehladuNoveInakosti = Nedefinovane
+    <System.ComponentModel.Browsable(False)> Pracovna = Nedefinovane ' s15 g003g: 003 TlacakVykazyZP
 End Enum
 
 Public Enum eNastavenieParamPrvku

@@ -363,14 +363,6 @@ Public Enum enumTriedenieCisloZamestRC
     <Description("Čísla PP")> Čísla_PP = 1
     <Description("Rodného čísla")> Rodného_čísla = 2
     <System.ComponentModel.Browsable(False)> ObdobieCisloZamestnanca = 4 ' 003 TlacakVykazySP: another version's member, no counterpart here (s15 g003g)
-    <System.ComponentModel.Browsable(False)> cisloZamestnanca = 5
-    <System.ComponentModel.Browsable(False)> RodneCisloZamestnanca = 6
-    <System.ComponentModel.Browsable(False)> cisloPracovnehoPomeru = 7
-    <System.ComponentModel.Browsable(False)> tedPrPriezviskoMeno = 8
-    <System.ComponentModel.Browsable(False)> tedCisloZamestnanca = 9
-    <System.ComponentModel.Browsable(False)> tedRodneCislo = 10
-    <System.ComponentModel.Browsable(False)> Cislo = 11
-    <System.ComponentModel.Browsable(False)> MenoZamestnanca = 12
 End Enum
 
 ''' <summary>

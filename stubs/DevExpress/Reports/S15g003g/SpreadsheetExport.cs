@@ -36,3 +36,23 @@ namespace DevExpress.Spreadsheet
         public Alignment Alignment => new Alignment(s.Alignment);
     }
 }
+
+namespace DevExpress.XtraSpreadsheet
+{
+    using DevExpress.Spreadsheet;
+
+    public partial class SpreadsheetControl
+    {
+        public SpreadsheetControlOptions Options { get; } = new SpreadsheetControlOptions();
+        /// <summary>Saves the loaded workbook to Options.Save.CurrentFileName (003 TlacakPrehladyPam fills a template and
+        /// saves it under the output's name).</summary>
+        public void SaveDocument()
+        {
+            var f = Options.Save.CurrentFileName;
+            if (string.IsNullOrEmpty(f)) throw new InvalidOperationException("No file name to save the workbook to.");
+            ((Workbook)Document).SaveDocument(f, DocumentFormat.OpenXml);
+        }
+    }
+    public class SpreadsheetControlOptions { public SpreadsheetSaveOptions Save { get; } = new SpreadsheetSaveOptions(); }
+    public class SpreadsheetSaveOptions { public string CurrentFileName { get; set; } = ""; }
+}

@@ -43,4 +43,9 @@ Namespace EcoSun.Win.Pam
         VPP = 2
         VPPnepravidelny = 4
     End Enum
+    ''' <summary>TlacakVykazySP: what PripravMainKolekciu(odkial) is asked for when the form recalculates the reports
+    ''' itself: the master collection, started from none of the places eGroupNastavenieTlace tells apart.</summary>
+    Public Enum enumSposobTlactKolekcie
+        PripravMaster = eGroupNastavenieTlace.Nedefinovane
+    End Enum
 End Namespace

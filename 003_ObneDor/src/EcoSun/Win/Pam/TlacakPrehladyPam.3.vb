@@ -309,7 +309,7 @@ Partial Public Class TlacakPrehladyPam
                     CsvFile = String.Format("PrílohaPodpory{2}_{0}_{1}_{3}.csv", Mesiac, Rok, novyUow.VlastnaOrganizacia.ICO, prev.Nazov)
 
                     filter = CriteriaOperator.Parse(String.Format("{0}=? And {1}=?", NameOf(tPamMzdyVypocet.Mesiac), NameOf(tPamMzdyVypocet.Rok)), Mesiac, Rok)
-                    filter = GroupOperator.Combine(GroupOperatorType.And, filter, CriteriaOperator.Parse(String.Format("{0}.{1}.{2}.{3}=?", NameOf(tPamMzdyVypocet.PracovnyPomer), NameOf(tPamMzdyVypocet.PracPomer.Parametre), NameOf(tPamMzdyVypocet.PracPomer.Parametre.HS), NameOf(tHS.Prevadzka)), prev.Oid))
+                    filter = GroupOperator.Combine(GroupOperatorType.And, filter, CriteriaOperator.Parse(String.Format("{0}.{1}.{2}.{3}=?", NameOf(tPamMzdyVypocet.PracPomer), NameOf(tPamPracovnyPomer.Parametre), NameOf(tPamPracovnyPomerParametre.HS), NameOf(tHS.Prevadzka)), prev.Oid))
 
                     VytvorCSVsuborVykazu(Riadok, CsvFile, filter)
                 Next
@@ -320,7 +320,7 @@ Partial Public Class TlacakPrehladyPam
             filter = CriteriaOperator.Parse(String.Format("{0}=? And {1}=?", NameOf(tPamMzdyVypocet.Mesiac), NameOf(tPamMzdyVypocet.Rok)), Mesiac, Rok)
             ' Matches calculations whose cost centre has no establishment. These go to the file
             ' without an establishment name.
-            filter = GroupOperator.Combine(GroupOperatorType.And, filter, CriteriaOperator.Parse(String.Format("Isnull({0}.{1}.{2}.{3})", NameOf(tPamMzdyVypocet.PracovnyPomer), NameOf(tPamMzdyVypocet.PracPomer.Parametre), NameOf(tPamMzdyVypocet.PracPomer.Parametre.HS), NameOf(tHS.Prevadzka))))
+            filter = GroupOperator.Combine(GroupOperatorType.And, filter, CriteriaOperator.Parse(String.Format("Isnull({0}.{1}.{2}.{3})", NameOf(tPamMzdyVypocet.PracPomer), NameOf(tPamPracovnyPomer.Parametre), NameOf(tPamPracovnyPomerParametre.HS), NameOf(tHS.Prevadzka))))
             CsvFile = String.Format("PrílohaPodpory{2}_{0}_{1}.csv", Mesiac, Rok, novyUow.VlastnaOrganizacia.ICO)
 
             VytvorCSVsuborVykazu(Riadok, CsvFile, filter)

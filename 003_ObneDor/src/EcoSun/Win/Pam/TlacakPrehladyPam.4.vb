@@ -28,9 +28,9 @@ Partial Public Class TlacakPrehladyPam
 
         ' Rows are sorted by HS number, then surname, then first name, so the file groups
         ' employees by that number.
-        xpcVykazy.Sorting.Add(New SortProperty($"{NameOf(tPamVykazKurzArbeit.PracovnyPomer)}.{NameOf(tPamVykazKurzArbeit.PracovnyPomer.Parametre)}.{NameOf(tPamVykazKurzArbeit.PracovnyPomer.Parametre.HS)}.{NameOf(tPamVykazKurzArbeit.PracovnyPomer.Parametre.HS.Cislo)}", DB.SortingDirection.Ascending))
-        xpcVykazy.Sorting.Add(New SortProperty($"{NameOf(tPamVykazKurzArbeit.PracovnyPomer)}.{NameOf(tPamVykazKurzArbeit.PracovnyPomer.Zamestnanec)}.{NameOf(tPamVykazKurzArbeit.PracovnyPomer.Zamestnanec.Priezvisko)}", DB.SortingDirection.Ascending))
-        xpcVykazy.Sorting.Add(New SortProperty($"{NameOf(tPamVykazKurzArbeit.PracovnyPomer)}.{NameOf(tPamVykazKurzArbeit.PracovnyPomer.Zamestnanec)}.{NameOf(tPamVykazKurzArbeit.PracovnyPomer.Zamestnanec.Meno)}", DB.SortingDirection.Ascending))
+        xpcVykazy.Sorting.Add(New SortProperty($"{NameOf(tPamVykazKurzArbeit.PracovnyPomer)}.{NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamPracovnyPomerParametre.HS)}.{NameOf(tHS.Cislo)}", DB.SortingDirection.Ascending))
+        xpcVykazy.Sorting.Add(New SortProperty($"{NameOf(tPamVykazKurzArbeit.PracovnyPomer)}.{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tPamKmen.Priezvisko)}", DB.SortingDirection.Ascending))
+        xpcVykazy.Sorting.Add(New SortProperty($"{NameOf(tPamVykazKurzArbeit.PracovnyPomer)}.{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tPamKmen.Meno)}", DB.SortingDirection.Ascending))
 
         ' With no matching records, no file is written and no message is shown.
         If (xpcVykazy.Count = 0) Then

@@ -47,14 +47,14 @@ Namespace EcoSun.Win.Pam
                         ' from piling up.
                         sortProp.Clear()
                         Select Case CType(BEnumGridLookUpEditTriedenie.EditValue, enumTriedenieCisloZamestRC)
-                            Case enumTriedenieCisloZamestRC.cisloZamestnanca
+                            Case enumTriedenieCisloZamestRC.Priezviska
                                 ' Rows are sorted by PriezviskoMenoTitul, and PracPomer.Cislo
                                 ' breaks ties between equal values.
                                 sortProp.Add(New DevExpress.Xpo.SortProperty(String.Format("{0}.{1}.{2}", "PracPomer", "Zamestnanec", "PriezviskoMenoTitul"), DevExpress.Xpo.DB.SortingDirection.Ascending))
                                 sortProp.Add(New DevExpress.Xpo.SortProperty(String.Format("{0}.{1}", "PracPomer", "Cislo"), DevExpress.Xpo.DB.SortingDirection.Ascending))
-                            Case enumTriedenieCisloZamestRC.cisloPracovnehoPomeru
+                            Case enumTriedenieCisloZamestRC.Čísla_PP
                                 sortProp.Add(New DevExpress.Xpo.SortProperty(String.Format("{0}.{1}", "PracPomer", "Cislo"), DevExpress.Xpo.DB.SortingDirection.Ascending))
-                            Case enumTriedenieCisloZamestRC.RodneCisloZamestnanca
+                            Case enumTriedenieCisloZamestRC.Rodného_čísla
                                 sortProp.Add(New DevExpress.Xpo.SortProperty(String.Format("{0}.{1}.{2}", "PracPomer", "Zamestnanec", "RodneCislo"), DevExpress.Xpo.DB.SortingDirection.Ascending))
                         End Select
                     Else
@@ -172,11 +172,11 @@ Namespace EcoSun.Win.Pam
                         ' sort stays Nothing when the choice is empty or matches none of the
                         ' cases.
                         Select Case CType(BEnumGridLookUpEditTriedenie.EditValue, enumTriedenieCisloZamestRC)
-                            Case enumTriedenieCisloZamestRC.cisloZamestnanca
+                            Case enumTriedenieCisloZamestRC.Priezviska
                                 sort = New DevExpress.Xpo.SortProperty(String.Format("{0}.{1}.{2}", "PracovnyPomer", "Zamestnanec", "PriezviskoMenoTitul"), DevExpress.Xpo.DB.SortingDirection.Ascending)
-                            Case enumTriedenieCisloZamestRC.RodneCisloZamestnanca
+                            Case enumTriedenieCisloZamestRC.Rodného_čísla
                                 sort = New DevExpress.Xpo.SortProperty(String.Format("{0}.{1}.{2}", "PracovnyPomer", "Zamestnanec", "RodneCislo"), DevExpress.Xpo.DB.SortingDirection.Ascending)
-                            Case enumTriedenieCisloZamestRC.cisloPracovnehoPomeru
+                            Case enumTriedenieCisloZamestRC.Čísla_PP
                                 sort = New DevExpress.Xpo.SortProperty(String.Format("{0}.{1}", "PracovnyPomer", "Cislo"), DevExpress.Xpo.DB.SortingDirection.Ascending)
                         End Select
 

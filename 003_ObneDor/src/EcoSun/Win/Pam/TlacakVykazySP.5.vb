@@ -301,14 +301,14 @@ Partial Public Class TlacakVykazySP
         If DataSpolFun.MaHodnotu(BEnumGridLookUpEditTriedenie.EditValue) Then
             Select Case CType(BEnumGridLookUpEditTriedenie.EditValue, enumTriedenieCisloZamestRC)
 
-                Case enumTriedenieCisloZamestRC.tedPrPriezviskoMeno
+                Case enumTriedenieCisloZamestRC.Priezviska
                     lSortCollection.Add(New SortProperty("PracovnyPomer.Zamestnanec.PriezviskoMenoTitul", DevExpress.Xpo.DB.SortingDirection.Ascending))
                     lSortCollection.Add(New SortProperty("PracovnyPomer.Cislo", DevExpress.Xpo.DB.SortingDirection.Ascending))
 
-                Case enumTriedenieCisloZamestRC.tedCisloZamestnanca
+                Case enumTriedenieCisloZamestRC.Čísla_PP
                     lSortCollection.Add(New SortProperty("PracovnyPomer.Cislo", DevExpress.Xpo.DB.SortingDirection.Ascending))
 
-                Case enumTriedenieCisloZamestRC.tedRodneCislo
+                Case enumTriedenieCisloZamestRC.Rodného_čísla
                     lSortCollection.Add(New SortProperty("PracovnyPomer.Zamestnanec.RodneCislo", DevExpress.Xpo.DB.SortingDirection.Ascending))
             End Select
         Else

@@ -262,9 +262,9 @@ Partial Public Class TlacakVykazyZP
 
             If DataSpolFun.MaHodnotu(BEnumGridLookUpEditTriedenie.EditValue) Then
                 Select Case CType(BEnumGridLookUpEditTriedenie.EditValue, enumTriedenieCisloZamestRC)
-                    Case enumTriedenieCisloZamestRC.Cislo
+                    Case enumTriedenieCisloZamestRC.Čísla_PP
                         lSort.Add(New DevExpress.Xpo.SortProperty("PracPomer.Cislo", DevExpress.Xpo.DB.SortingDirection.Ascending))
-                    Case enumTriedenieCisloZamestRC.MenoZamestnanca
+                    Case enumTriedenieCisloZamestRC.Priezviska
                         lSort.Add(New DevExpress.Xpo.SortProperty("PracPomer.Zamestnanec.PriezviskoMenoTitul", DevExpress.Xpo.DB.SortingDirection.Ascending))
                         lSort.Add(New DevExpress.Xpo.SortProperty("PracPomer.Cislo", DevExpress.Xpo.DB.SortingDirection.Ascending))
                     Case enumTriedenieCisloZamestRC.Rodného_čísla

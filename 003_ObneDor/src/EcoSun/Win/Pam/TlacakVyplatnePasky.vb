@@ -188,7 +188,7 @@ Public Class TlacakVyplatnePasky
     Private Sub NastavVyberPokladne()
         BLayoutControl1.BeginUpdate()
         Try
-            For Each loItem As DevExpress.XtraLayout.BaseLayoutItem In DirectCast(LayoutControlGroup1.Items, System.Collections.CollectionBase)
+            For Each loItem As DevExpress.XtraLayout.BaseLayoutItem In LayoutControlGroup1.Items
                 loItem.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             Next
 
