@@ -132,7 +132,8 @@ Public Enum eGroupNastavenieTlace
     <System.ComponentModel.Browsable(False)> Rezim_Tlac = Nedefinovane
     <System.ComponentModel.Browsable(False)> Tlacidla = Nedefinovane
     <System.ComponentModel.Browsable(False)> TlacidlaVOknePrehladuNoveInakosti = Nedefinovane
-    <System.ComponentModel.Browsable(False)> Pracovna = Nedefinovane ' s15 g003g: 003 TlacakVykazyZP
+    <System.ComponentModel.Browsable(False)> Pracovna = Nedefinovane ' s15 g003g: 003 TlacakVykazyZP, TlacakPracZmluvy
+    <System.ComponentModel.Browsable(False)> tlacVObjekte = Nedefinovane
 End Enum
 
 Public Enum eNastavenieParamPrvku

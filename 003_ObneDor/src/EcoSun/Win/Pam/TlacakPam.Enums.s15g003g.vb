@@ -48,4 +48,9 @@ Namespace EcoSun.Win.Pam
     Public Enum enumSposobTlactKolekcie
         PripravMaster = eGroupNastavenieTlace.Nedefinovane
     End Enum
+    ''' <summary>TlacakPracZmluvy: the contract print that lists several employees ("Oboznamovací list zamestnancov", 216,
+    ''' the one print of the contracts branch made for a set of marked employment relations).</summary>
+    Public Enum TlacakMenuNode
+        Pam_Pam_Zmluvy_ZmluvaListOsob = 216
+    End Enum
 End Namespace

@@ -130,11 +130,11 @@ Partial Public Class TlacakPracZmluvy
 
         ' Only direct print, the previews and file output set this flag. Other print types still
         ' reach the RTF branches, but with False.
-        If coTlacim = TypParent.eTypTlace.priamaTlac OrElse
-            coTlacim = TypParent.eTypTlace.tlacNewNahladPouzivatela OrElse
-            coTlacim = TypParent.eTypTlace.tlacNewNahladTlace OrElse
-            coTlacim = TypParent.eTypTlace.tlacNewNahladPeview OrElse
-            coTlacim = TypParent.eTypTlace.tlacDoSuboru Then
+        If coTlacim = eTypTlace.TlacitPriamo OrElse
+            coTlacim = eTypTlace.Report OrElse
+            coTlacim = eTypTlace.Report OrElse
+            coTlacim = eTypTlace.Report OrElse
+            coTlacim = eTypTlace.ExportTo Then
 
             lBooSaveToFile = True
         End If

@@ -15,7 +15,7 @@ Partial Public Class TlacakPracZmluvy
     ''' restored only when lIdemTlacit is True. Otherwise the unsaved attachment and the original
     ''' setting are just passed back through the ByRef parameters.
     ''' </summary>
-    Private Sub VytvoritRtfSúborAUlozitDoPrilohy(in_Sablona As String, in_popis As String, ByRef rptSnap As SnapPrehladBase, lIdemTlacit As Boolean, ByRef lNastaveniePoExporte As Boolean, ByRef lPrilohaZml As tPamPriloha)
+    Private Sub VytvoritRtfSúborAUlozitDoPrilohy(in_Sablona As String, in_popis As String, ByRef rptSnap As SnapPrehladBase, lIdemTlacit As Boolean, Optional ByRef lNastaveniePoExporte As Boolean = False, Optional ByRef lPrilohaZml As tPamPriloha = Nothing)
         ' MainCollection is rebuilt here because the data source and the attachment below both
         ' read it.
         PripravMainKolekciuTemp()
@@ -36,8 +36,8 @@ Partial Public Class TlacakPracZmluvy
 
         ' The user's own value is kept so it can be put back after the forced export. It is only
         ' overwritten when printing, which is also the only case where it is restored.
-        lNastaveniePoExporte = UnitOfWorkEcoSun(MainCollection.Session).AplikaciaData.NastaveniaFw.Uzivatel.NeotvaratPoExporte
-        If lIdemTlacit Then UnitOfWorkEcoSun(MainCollection.Session).AplikaciaData.NastaveniaFw.Uzivatel.NeotvaratPoExporte = True
+        lNastaveniePoExporte = CType(MainCollection.Session, UnitOfWorkEcoSun).AplikaciaData.NastaveniaFw.Uzivatel.NeotvaratPoExporte
+        If lIdemTlacit Then CType(MainCollection.Session, UnitOfWorkEcoSun).AplikaciaData.NastaveniaFw.Uzivatel.NeotvaratPoExporte = True
         SpustiSnap(rptSnap)
 
         lPrilohaZml = New tPamPriloha(MainCollection.Session)
@@ -58,7 +58,7 @@ Partial Public Class TlacakPracZmluvy
                 Info.Vystraha("Zmluva nebola vygenerovaná!")
             End If
 
-            UnitOfWorkEcoSun(MainCollection.Session).AplikaciaData.NastaveniaFw.Uzivatel.NeotvaratPoExporte = lNastaveniePoExporte
+            CType(MainCollection.Session, UnitOfWorkEcoSun).AplikaciaData.NastaveniaFw.Uzivatel.NeotvaratPoExporte = lNastaveniePoExporte
         End If
     End Sub
     ''' <summary>
@@ -107,19 +107,19 @@ Partial Public Class TlacakPracZmluvy
                         ' This takes the highest amount among wage items whose code starts with
                         ' M0187. With no matching rows, Evaluate gives Nothing and CDec turns it
                         ' into 0, printed as "0.00".
-                        Dim lCiastka As Decimal = CDec(Uow.Evaluate(GetType(tPamMzdove), CriteriaOperator.Parse($"Max({NameOf(tPamMzdove.Ciastka)})"), CriteriaOperator.Parse($"{NameOf(tPamMzdove.MzdovaPolozka)}.{NameOf(tPamMzdove.MzdovaPolozka.Kod)} like 'M0187%' AND {NameOf(tPamMzdove.PamPracovnyPomer)}=?", p.Oid)))
+                        Dim lCiastka As Decimal = CDec(Uow.Evaluate(GetType(tPamMzdove), CriteriaOperator.Parse($"Max({NameOf(tPamMzdove.Ciastka)})"), CriteriaOperator.Parse($"{NameOf(tPamMzdove.MzdovaPolozka)}.{NameOf(tDefiniciaMzdovaPolozka.Kod)} like 'M0187%' AND {NameOf(tPamMzdove.PamPracovnyPomer)}=?", p.Oid)))
                         ' With AwayFromZero, 1234.565 becomes 1234.57, where the default banker's
                         ' rounding would give 1234.56.
                         lCiastka = Math.Round(lCiastka, 2, MidpointRounding.AwayFromZero)
                         lTlacakPol.Pole13 = String.Format("{0:0.00}", lCiastka)
                     Else
-                        Dim lCiastka As Decimal = CDec(Uow.Evaluate(GetType(tPamMzdove), CriteriaOperator.Parse($"Max({NameOf(tPamMzdove.Ciastka)})"), CriteriaOperator.Parse($"{NameOf(tPamMzdove.MzdovaPolozka)}.{NameOf(tPamMzdove.MzdovaPolozka.Kod)}=? AND {NameOf(tPamMzdove.PamPracovnyPomer)}=?",
+                        Dim lCiastka As Decimal = CDec(Uow.Evaluate(GetType(tPamMzdove), CriteriaOperator.Parse($"Max({NameOf(tPamMzdove.Ciastka)})"), CriteriaOperator.Parse($"{NameOf(tPamMzdove.MzdovaPolozka)}.{NameOf(tDefiniciaMzdovaPolozka.Kod)}=? AND {NameOf(tPamMzdove.PamPracovnyPomer)}=?",
                     "M002", p.Oid)))
                         lCiastka = Math.Round(lCiastka, 2, MidpointRounding.AwayFromZero)
                         lTlacakPol.Pole13 = String.Format("{0:0.00}", lCiastka)
                     End If
                     lTlacakPol.Pole14 = p.Parametre.UvazokHodin.ToString("#0.00")
-                    If p.PracPomerNaDobu = EnumPracovnyPomerNaDobu.Neurcita Then
+                    If p.PracPomerNaDobu = EnumPracovnyPomerNaDobu.Neurčitú Then
                         lTlacakPol.Pole15 = "neurčito"
                     Else
                         ' For a Date, Nothing is DateTime.MinValue, so an unset end date prints as
@@ -271,7 +271,7 @@ Partial Public Class TlacakPracZmluvy
                         lTlacakPol.Pole7 = p.Zamestnanec.DatumNarodenia.ToString("dd.MM.yyyy")
                     End If
                     lTlacakPol.Pole8 = p.Zaciatok.ToString("dd.MM.yyyy")
-                    If p.PracPomerNaDobu = EnumPracovnyPomerNaDobu.Neurcita Then
+                    If p.PracPomerNaDobu = EnumPracovnyPomerNaDobu.Neurčitú Then
                         lTlacakPol.Pole9 = "neurčito"
                     Else
                         If p.DobaUrcitaDo <> Nothing Then

@@ -80,7 +80,7 @@ Partial Public Class TlacakPracZmluvy
     ''' </summary>
     Public Overrides Function Validator() As Boolean
 
-        If OdkialTlacim = NastavenieTlace.tlacVObjekte Then
+        If OdkialTlacim = eGroupNastavenieTlace.tlacVObjekte Then
             Return MyBase.Validator()
         Else
             Return True
