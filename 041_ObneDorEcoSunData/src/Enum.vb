@@ -227,6 +227,12 @@ Public Enum enumZdravotnyStav
     <System.ComponentModel.Browsable(False)> Duchovny = 121
     <System.ComponentModel.Browsable(False)> Invalidny_tretieho_stupna_status = 122
     <System.ComponentModel.Browsable(False)> Invalidny_prveho_alebo_druheho_stupna_status = 123
+    <System.ComponentModel.Browsable(False)> z1_vyplaca_invalidka_bez_III = 124 ' 003 ExportToFDFPam: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> z2_vyplaca_invalidku_3 = 125
+    <System.ComponentModel.Browsable(False)> z3_nevyplaca_invalidku_1 = 126
+    <System.ComponentModel.Browsable(False)> z4_nevyplaca_invalidku_2 = 127
+    <System.ComponentModel.Browsable(False)> z5_nevyplaca_invalidku_3 = 128
+    <System.ComponentModel.Browsable(False)> z7_ina_osobitna_situacia = 129
 End Enum
 
 ''' <summary>
@@ -316,6 +322,7 @@ End Enum
 Public Enum enumTypZrazky
     <Description("Povinné zrážky")> Povinné_zrážky = 0
     <Description("Nepovinné zrážky")> Nepovinné_zrážky = 1
+    <System.ComponentModel.Browsable(False)> Dohoda = 3 ' 003 ExportToFDFPam: another version's member, no counterpart here (s15 g003g)
 End Enum
 
 ''' <summary>

@@ -411,6 +411,8 @@ Public Enum EnumPravnySubjekt
     ' s13g021d: 021 WebObchodVFP's partner code "O" (a foreign partner)
     <ComponentModel.Browsable(False)> Zahranicny_partner = 7
     <System.ComponentModel.Browsable(False)> _Nik = 8 ' 003 uPanelGridAdresaPam: another version's "no legal subject" of an organization not filled in
+    <System.ComponentModel.Browsable(False)> NezisknyPodnikatel = 101 ' 003 ExportToFDFPam: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> NeziskovaOrganizacia = 102
 End Enum
 
 Public Enum EnumTestovanieSpecifikaciaDodavatela

@@ -49,7 +49,7 @@ Namespace EcoSun.Win.Pam
             End If
 
             'Vypĺňame rozsah cez v ktorom je vypočítané predj. obdobie čerpania
-            Dim lToPredchodzi As tPamNepritomnost = CType(uow.FindObject(GetType(tPamNepritomnost), DevExpress.Data.Filtering.CriteriaOperator.Parse($"{NameOf(tPamNepritomnost.PracPomer)}.{NameOf(tPamNepritomnost.PracPomer.Oid)}=? And {NameOf(tPamNepritomnost.ObdobieOd)}>=? And {NameOf(tPamNepritomnost.DruhNepritomnosti)} IN(0,1,514,590,2,3,4)", lPracPomer.Oid, New Date(lRok1, uow.AplikaciaData.ROT.Obdobie, 1))), tPamNepritomnost)
+            Dim lToPredchodzi As tPamNepritomnost = CType(uow.FindObject(GetType(tPamNepritomnost), DevExpress.Data.Filtering.CriteriaOperator.Parse($"{NameOf(tPamNepritomnost.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamNepritomnost.ObdobieOd)}>=? And {NameOf(tPamNepritomnost.DruhNepritomnosti)} IN(0,1,514,590,2,3,4)", lPracPomer.Oid, New Date(lRok1, uow.AplikaciaData.ROT.Obdobie, 1))), tPamNepritomnost)
             ' The last working day is the day before the absence found from the accounting month
             ' of lRok1. lRok1 of 0 cannot form a valid date here.
             If lToPredchodzi IsNot Nothing Then

@@ -38,7 +38,7 @@ Partial Public Class ExportToFDFPam
             c = String.Empty
             druhPP = 1
             ' 1 means fixed term, 2 any other term. It is written only for PP.
-            lFdf.Nahrad("PracDoba", IIf(a.PracPomerNaDobu = EnumPracovnyPomerNaDobu.na_dobu_urcitu, 1, 2).ToString, False)
+            lFdf.Nahrad("PracDoba", IIf(a.PracPomerNaDobu = EnumPracovnyPomerNaDobu.Určitú, 1, 2).ToString, False)
         ElseIf "|ZECD1N|ZECD1|".Contains("|" & a.Parametre.DruhRLFO.TypZamestnancaSP & "|") Then
             bdPrac = "DVP"
             druhPP = 3
@@ -97,7 +97,7 @@ Partial Public Class ExportToFDFPam
         ' entries are dropped.
         pNep = pNep.FindAll(Function(x) "|1|514|590|5|1017|1014|1015|17|18|61|221|72|".Contains("|" & CInt(x.DruhNepritomnosti).ToString & "|"))
         Dim i = 1
-        For Each npV In pNep
+        For Each npV As Object In pNep
             lFdf.Nahrad("PrerusDovod" & i.ToString, npV.DruhNep, False)
             lFdf.Nahrad("Prerus" & i.ToString & "OdDen", npV.ObdobieOd.ToString("dd"), False)
             lFdf.Nahrad("Prerus" & i.ToString & "OdMes", npV.ObdobieOd.ToString("MM"), False)
@@ -122,7 +122,7 @@ Partial Public Class ExportToFDFPam
         ' here.
         npVyl = npVyl.FindAll(Function(x) "|0|1|514|590|2|3|4|1086|".Contains("|" & CInt(x.DruhNepritomnosti).ToString & "|"))
         i = 1
-        For Each npV In npVyl
+        For Each npV As Object In npVyl
             lFdf.Nahrad("VylucDovod" & i.ToString, npV.DruhNep, False)
             lFdf.Nahrad("Vyluc" & i.ToString & "OdDen", npV.ObdobieOd.ToString("dd"), False)
             lFdf.Nahrad("Vyluc" & i.ToString & "OdMes", npV.ObdobieOd.ToString("MM"), False)

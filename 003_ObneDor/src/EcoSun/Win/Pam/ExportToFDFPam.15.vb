@@ -106,13 +106,13 @@ Partial Public Class ExportToFDFPam
 
         ' Side effect: the application's current month and year settings are switched to this
         ' calculation's period, so they stay changed after the form is filled.
-        AplikaciaDataEcosun(uow.AplikaciaData).Nastavenia.AktualnyMesiac = vypocet.Mesiac
-        AplikaciaDataEcosun(uow.AplikaciaData).Nastavenia.AktualnyRok = vypocet.Rok
+        CType(uow.AplikaciaData, AplikaciaDataEcosun).Nastavenia.AktualnyMesiac = vypocet.Mesiac
+        CType(uow.AplikaciaData, AplikaciaDataEcosun).Nastavenia.AktualnyRok = vypocet.Rok
 
         Dim pravnaForma As tPravnaForma
         ' The legal form comes from the application's own organization in the global settings, not
         ' from the employer of this calculation.
-        pravnaForma = AplikaciaDataEcosun(uow.AplikaciaData).Nastavenia.Global?.VlastnaOrganizacia?.PravnaForma
+        pravnaForma = CType(uow.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global?.VlastnaOrganizacia?.PravnaForma
         If IsNothing(pravnaForma) = False Then _
             lFdf.Nahrad("pravna_forma", pravnaForma.PravnaFormaKod, True)
 

@@ -69,7 +69,7 @@ Partial Public Class ExportToFDFPam
 
 
       ' Udaje pre Firmu / FO
-      If DataSpolFun.MaHodnotu(lOrganizacia.PravnySubjekt) AndAlso lOrganizacia.PravnySubjekt = EnumPravnySubjekt.FO Then
+      If DataSpolFun.MaHodnotu(lOrganizacia.PravnySubjekt) AndAlso lOrganizacia.PravnySubjekt = EnumPravnySubjekt.Fyzický Then
         ' FO
         lFdf.Nahrad("fo_priezvisko", lOrganizacia?.FyzickaOsoba?.Priezvisko, True)
         lFdf.Nahrad("fo_meno", lOrganizacia?.FyzickaOsoba?.Meno, True)

@@ -80,7 +80,7 @@ Partial Public Class ExportToFDFPam
             ' An employer whose PravnySubjekt is FO takes name, titles, address and contacts from
             ' FyzickaOsoba. Any other employer, or one without PravnySubjekt, uses the
             ' organization record itself.
-            If DataSpolFun.MaHodnotu(lZamestnavatel.PravnySubjekt) AndAlso lZamestnavatel.PravnySubjekt() = EnumPravnySubjekt.FO Then
+            If DataSpolFun.MaHodnotu(lZamestnavatel.PravnySubjekt) AndAlso lZamestnavatel.PravnySubjekt() = EnumPravnySubjekt.Fyzický Then
 
                 lFdf.Nahrad("FO_priezvisko", lZamestnavatel?.FyzickaOsoba?.Priezvisko, True)
                 lFdf.Nahrad("FO_meno", lZamestnavatel?.FyzickaOsoba?.Meno, True)

@@ -35,7 +35,7 @@ Namespace EcoSun.Win.Pam
                 Exit Sub
             End If
             Dim Zamestnanec = PracPom.Zamestnanec
-            If in_RodDov = False AndAlso RLFO.DruhNepritomnosti = enumDruhNepritomnosti.Rodicovska_dovolenka Then
+            If in_RodDov = False AndAlso RLFO.DruhNepritomnosti = enumDruhNepritomnosti.Rodičovská_dovolenka Then
                 Me.lFdf.Nahrad("TypRLFO", CInt(2).ToString())
             Else
                 Me.lFdf.Nahrad("TypRLFO", CInt(RLFO.TypRLFO).ToString())
@@ -131,7 +131,7 @@ Namespace EcoSun.Win.Pam
             End If
             AddDateToDictionary8zn("DatumVznikuPoistenia9", RLFO.DatumVznikuPoistenia)
             AddDateToDictionary8zn("DatumZruseniaPrihlasenia9", RLFO.DatumZruseniaPrihlasenia)
-            If in_RodDov = False OrElse RLFO.DruhNepritomnosti <> enumDruhNepritomnosti.Rodicovska_dovolenka Then
+            If in_RodDov = False OrElse RLFO.DruhNepritomnosti <> enumDruhNepritomnosti.Rodičovská_dovolenka Then
                 AddDateToDictionary8zn("DatumVznikuPrerusenia9", RLFO.DatumVznikuPrerusenia)
             End If
             ' The reason code depends only on in_RodDov, not on the absence kind, so every record
@@ -141,7 +141,7 @@ Namespace EcoSun.Win.Pam
             End If
             AddDateToDictionary8zn("DatumZanikuPrerusenia9", RLFO.DatumZanikuPrerusenia)
             AddDateToDictionary8zn("DatumZanikuPoistenia9", RLFO.DatumZanikuPoistenia)
-            If RLFO.TypRLFO = enumTypRLFO.PrerusovieKetr Then
+            If RLFO.TypRLFO = enumTypRLFO.Prerušenie Then
                 ' This converts 1 to 2 and 2 to 1. It is written only for the PrerusovieKetr type.
                 Me.lFdf.Nahrad("PracovnyPomer9", (3 - CInt(PracPom.PracPomerNaDobu)).ToString())
             End If
@@ -149,7 +149,7 @@ Namespace EcoSun.Win.Pam
 
             AddDateToDictionary8zn("DatumZaciatkuMD9", RLFO.DatumZaciatkuMD)
             AddDateToDictionary8zn("DatumUkonceniaMD9", RLFO.DatumSkonceniaMD)
-            If in_RodDov = True AndAlso RLFO.DruhNepritomnosti = enumDruhNepritomnosti.Rodicovska_dovolenka Then
+            If in_RodDov = True AndAlso RLFO.DruhNepritomnosti = enumDruhNepritomnosti.Rodičovská_dovolenka Then
                 Me.AddDateToDictionary8zn("DatumZaciatkuRD9", RLFO.DatumZaciatkuRD)
                 Me.AddDateToDictionary8zn("DatumSkonceniaRD9", RLFO.DatumSkonceniaRD)
             End If
@@ -234,7 +234,7 @@ Namespace EcoSun.Win.Pam
             Dim Zamestnanec = PracPom.Zamestnanec
             ' Outside in_RodDov mode, parental leave is always sent as type 2, as in the 2023
             ' form.
-            If in_RodDov = False AndAlso RLFO.DruhNepritomnosti = enumDruhNepritomnosti.Rodicovska_dovolenka Then
+            If in_RodDov = False AndAlso RLFO.DruhNepritomnosti = enumDruhNepritomnosti.Rodičovská_dovolenka Then
                 Me.lFdf.Nahrad("TypRLFO", CInt(2).ToString())
             Else
                 Me.lFdf.Nahrad("TypRLFO", CInt(RLFO.TypRLFO).ToString())
@@ -325,7 +325,7 @@ Namespace EcoSun.Win.Pam
             AddDateToDictionary8zn("DatumZruseniaPrihlasenia9", RLFO.DatumZruseniaPrihlasenia)
             ' The interruption start date is left out only when in_RodDov is set and the absence
             ' is parental leave.
-            If in_RodDov = False OrElse RLFO.DruhNepritomnosti <> enumDruhNepritomnosti.Rodicovska_dovolenka Then
+            If in_RodDov = False OrElse RLFO.DruhNepritomnosti <> enumDruhNepritomnosti.Rodičovská_dovolenka Then
                 AddDateToDictionary8zn("DatumVznikuPrerusenia9", RLFO.DatumVznikuPrerusenia)
             End If
             ' In in_RodDov mode the reason code is never written.
@@ -334,13 +334,13 @@ Namespace EcoSun.Win.Pam
             End If
             AddDateToDictionary8zn("DatumZanikuPrerusenia9", RLFO.DatumZanikuPrerusenia)
             AddDateToDictionary8zn("DatumZanikuPoistenia9", RLFO.DatumZanikuPoistenia)
-            If RLFO.TypRLFO = enumTypRLFO.PrerusovieKetr Then
+            If RLFO.TypRLFO = enumTypRLFO.Prerušenie Then
                 Me.lFdf.Nahrad("PracovnyPomer9", (3 - CInt(PracPom.PracPomerNaDobu)).ToString())
             End If
             AddDateToDictionary8zn("DatumNarodeniaDietata9", RLFO.DatumNarodeniaDietata)
             AddDateToDictionary8zn("DatumZaciatkuMD9", RLFO.DatumZaciatkuMD)
             AddDateToDictionary8zn("DatumUkonceniaMD9", RLFO.DatumSkonceniaMD)
-            If in_RodDov = True AndAlso RLFO.DruhNepritomnosti = enumDruhNepritomnosti.Rodicovska_dovolenka Then
+            If in_RodDov = True AndAlso RLFO.DruhNepritomnosti = enumDruhNepritomnosti.Rodičovská_dovolenka Then
                 Me.AddDateToDictionary8zn("DatumZaciatkuRD9", RLFO.DatumZaciatkuRD)
                 Me.AddDateToDictionary8zn("DatumSkonceniaRD9", RLFO.DatumSkonceniaRD)
             End If

@@ -38,10 +38,10 @@ Namespace EcoSun.Win.Pam
                     Me.lFdf.NahradParameter("Koniec", "1", False)
                     lFdf.Nahrad("OznamenieOOPkon", tPamPracovnyPomer.Zaciatok.ToString("dd.MM.yyyy"), False)
                 End If
-                lFdf.Nahrad("mesiac", ObneDor.Fw.Base.PomocneFunkcie.NazovMesiacaSk(uow.AplikaciaData.ROT.Obdobie), False)
+                lFdf.Nahrad("mesiac", PomocneFunkcie.NazovMesiacaSk(uow.AplikaciaData.ROT.Obdobie), False)
                 ' Substring(2) gives the two-digit year, for example "2024" becomes "24".
                 lFdf.Nahrad("rok", uow.AplikaciaData.ROT.AppRok.Rok.Substring(2), False)
-                lFdf.Nahrad("NastupMesiac", ObneDor.Fw.Base.PomocneFunkcie.NazovMesiacaSk(tPamPracovnyPomer.Zaciatok.Month), False)
+                lFdf.Nahrad("NastupMesiac", PomocneFunkcie.NazovMesiacaSk(tPamPracovnyPomer.Zaciatok.Month), False)
                 lFdf.Nahrad("NastupRok", tPamPracovnyPomer.Zaciatok.Year.ToString().Substring(2), False)
                 Dim tOrganizacia As ObneDor.EcoSun.Data.tOrganizacia = CType(Me.uow.AplikaciaData, ObneDor.EcoSun.Data.AplikaciaDataEcosun).Nastavenia.Global.VlastnaOrganizacia
                 ' Without an own organisation, the employer fields and the "dna" date stay

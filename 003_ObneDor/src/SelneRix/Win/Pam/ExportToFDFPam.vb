@@ -57,8 +57,8 @@ Partial Public Class ExportToFDFPam
 
         Dim mzdyVypocet As New XPQuery(Of tPamMzdyVypocet)(uow)
 
-        Dim sumaZaPoukazanie As Decimal = CDec(uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocetPolozky.Ciastka)})"), CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocetPolozky.Mesiac)}=? And {NameOf(tPamMzdyVypocetPolozky.Rok)}=? And {NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka)}.{NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka.Kod)}=? And {NameOf(tPamMzdyVypocetPolozky.Ciastka)}>?", in_Mesiac, ToInteger(uow.AplikaciaData.ROT.AppRok.Rok), "M2_903", 0)))
-        Dim sumaZaPoukazaniePrekrocenie As Decimal = CDec(uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocetPolozky.Ciastka)})"), CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocetPolozky.Mesiac)}=? And {NameOf(tPamMzdyVypocetPolozky.Rok)}=? And {NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka)}.{NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka.Kod)}=? And {NameOf(tPamMzdyVypocetPolozky.Ciastka)}<?", in_Mesiac, ToInteger(uow.AplikaciaData.ROT.AppRok.Rok), "M2_903", 0)))
+        Dim sumaZaPoukazanie As Decimal = CDec(uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocetPolozky.Ciastka)})"), CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocetPolozky.Mesiac)}=? And {NameOf(tPamMzdyVypocetPolozky.Rok)}=? And {NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka)}.{NameOf(tDefiniciaMzdovaPolozka.Kod)}=? And {NameOf(tPamMzdyVypocetPolozky.Ciastka)}>?", in_Mesiac, ToInteger(uow.AplikaciaData.ROT.AppRok.Rok), "M2_903", 0)))
+        Dim sumaZaPoukazaniePrekrocenie As Decimal = CDec(uow.Evaluate(GetType(tPamMzdyVypocetPolozky), CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocetPolozky.Ciastka)})"), CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocetPolozky.Mesiac)}=? And {NameOf(tPamMzdyVypocetPolozky.Rok)}=? And {NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka)}.{NameOf(tDefiniciaMzdovaPolozka.Kod)}=? And {NameOf(tPamMzdyVypocetPolozky.Ciastka)}<?", in_Mesiac, ToInteger(uow.AplikaciaData.ROT.AppRok.Rok), "M2_903", 0)))
 
         AktrokMesiac = in_Mesiac
 
@@ -209,7 +209,7 @@ Partial Public Class ExportToFDFPam
                 mp.I_r8 = vys(R9)
 
                 ' Sums only the negative values of deviation code 2123 for the period Obdobie.
-                Dim nEPlatovyRozdiel As Decimal = CDec(uow2.Evaluate(GetType(tPamOdchylky), CriteriaOperator.Parse($"Sum({NameOf(tPamOdchylky.Hodnota1)})"), CriteriaOperator.Parse($"{NameOf(tPamOdchylky.Mesiac)}=? And {NameOf(tPamOdchylky.Hodnota1)}<? And {NameOf(tPamOdchylky.Odchylka)}.{NameOf(tPamOdchylky.Odchylka.Kod)}=?", uow2.AplikaciaData.ROT.Obdobie, 0, "2123")))
+                Dim nEPlatovyRozdiel As Decimal = CDec(uow2.Evaluate(GetType(tPamOdchylky), CriteriaOperator.Parse($"Sum({NameOf(tPamOdchylky.Hodnota1)})"), CriteriaOperator.Parse($"{NameOf(tPamOdchylky.Mesiac)}=? And {NameOf(tPamOdchylky.Hodnota1)}<? And {NameOf(tPamOdchylky.Odchylka)}.{NameOf(tDefiniciaMzdovaPolozka.Kod)}=?", uow2.AplikaciaData.ROT.Obdobie, 0, "2123")))
 
                 vys(R10) = mybDanBonus + zamPremia - nEPlatovyRozdiel + M3_964
 
