@@ -16,7 +16,7 @@ Partial Public Class TlacakELDP
     ''' </summary>
     Private Sub VypocitajPomocneHodnoty(in_Mesiac As Integer)
         Dim query4 = dcx_pmv _
-                    .Where(Function(a) a.Rok = Uow.AplikaciaData.ROT.AppRok.Rok.ToInteger AndAlso a.Mesiac = Uow.AplikaciaData.ROT.AppRokObdobie.Obdobie) _
+                    .Where(Function(a) a.Rok = Uow.AplikaciaData.ROT.AppRok.Rok.ToInteger AndAlso a.Mesiac = Uow.AplikaciaData.ROT.Obdobie) _
                     .Select(Function(b) New bv(Of Integer, Integer, tPamPracovnyPomer, Decimal, Decimal, Decimal, Decimal, Decimal, Decimal)(b.Rok, b.Mesiac, b.PracPomer,
                                                                                                                                       b.VymeriavaciZakladDane, b.Dan, b.RocneZuctovanieDane,
                                                                                                                                       b.DanovyBonus, b.DanovyBonusRZD, b.ZamestnaneckaPremia))

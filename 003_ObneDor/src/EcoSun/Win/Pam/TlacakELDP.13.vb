@@ -34,7 +34,7 @@ Partial Public Class TlacakELDP
         ' k zamestnaneckej premii
         Dim lstPremia = (From b In dcx_pmv
                     Where b.Rok = CInt(Uow.AplikaciaData.ROT.AppRok.Rok) AndAlso
-                   b.Mesiac = Uow.AplikaciaData.ROT.AppRokObdobie.Obdobie).Select(Function(b) New With {b.Rok, b.Mesiac, b.PracPomer, b.VymeriavaciZakladDane, b.Dan, b.RocneZuctovanieDane, b.DanovyBonus, b.DanovyBonusRZD, b.M3_964, b.ZamestnaneckaPremia}).ToList()
+                   b.Mesiac = Uow.AplikaciaData.ROT.Obdobie).Select(Function(b) New With {b.Rok, b.Mesiac, b.PracPomer, b.VymeriavaciZakladDane, b.Dan, b.RocneZuctovanieDane, b.DanovyBonus, b.DanovyBonusRZD, b.M3_964, b.ZamestnaneckaPremia}).ToList()
         ' This sums M3_964 over the payroll results of the application's current year and period.
         ' Only a positive total is added to BA.
         Dim lvstP = lstPremia.Sum(Function(x) x.M3_964)

@@ -200,8 +200,8 @@ Partial Public Class TlacakELDP
                 PrehladNaDU.BonusUrokVyplMinMesMzdy = mzdyPredMesiace.Sum(Function(b) b.DanovyBonusNaUroky)
                 PrehladNaDU.BonusUrokAktMesiac = mzdyAktualnyMesiac.Sum(Function(b) b.DanovyBonusNaUroky)
 
-                uowPrehlad.AplikaciaData.NastaveniaPam.AktualnyMesiac = in_Mesiac
-                uowPrehlad.AplikaciaData.NastaveniaPam.AktualnyRok = CInt(uowPrehlad.AplikaciaData.ROT.AppRok.Rok)
+                CType(uowPrehlad.AplikaciaData, AplikaciaDataEcosun).Nastavenia.AktualnyMesiac = in_Mesiac
+                CType(uowPrehlad.AplikaciaData, AplikaciaDataEcosun).Nastavenia.AktualnyRok = CInt(uowPrehlad.AplikaciaData.ROT.AppRok.Rok)
 
                 ' An unset or out-of-range payday (0, negative or over 31) falls back to 31, which
                 ' is then capped to the month's length below.

@@ -137,7 +137,7 @@ Partial Public Class TlacakELDP
         vystup = vystup & ".xlsx"
 
         Dim vystupFileName As String = Path.Combine(Cesta, vystup)
-        oWBPLmzdy.SaveDocument(vystupFileName, DocumentFormat.OpenXml)
+        oWBPLmzdy.SaveDocument(vystupFileName, DevExpress.Spreadsheet.DocumentFormat.OpenXml)
 
         Dim od As New OpenFileDialog() With {
         .InitialDirectory = Cesta,

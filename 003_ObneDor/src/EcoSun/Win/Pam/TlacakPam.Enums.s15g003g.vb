@@ -53,4 +53,30 @@ Namespace EcoSun.Win.Pam
     Public Enum TlacakMenuNode
         Pam_Pam_Zmluvy_ZmluvaListOsob = 216
     End Enum
+    ''' <summary>TlacakELDP: "Fond pracovnej doby" (8004).</summary>
+    Public Enum eMiezeNakladyPAM
+        FondPracovnejDoby = 8004
+    End Enum
+
+    ''' <summary>TlacakELDP: "Prehľad dochádzky" (6001), "Dochádzka zamestnancov" (6006).</summary>
+    Public Enum eZostavyPAM
+        Prehlad_dochadzky = 6001
+        EvidenciaDochadzky = 6006
+    End Enum
+
+    ''' <summary>TlacakELDP: "Evidenčný list dôchodkového poistenia" (1301), the regular ELDP.</summary>
+    Public Enum ListTreeZals
+        PravidelnyELDP = 1301
+    End Enum
+
+    ' TlacakELDP: the variant ExportToXMLPam.ReplaceAllNodes is asked for (another version's; the monthly overview for
+    ' the tax office or the payments overview, the own broadcasting-fee case): no counterpart here.
+    Public Enum eTypDatumkuELDP
+        <Browsable(False)> tdMzdPrehlUrad = 1
+        <Browsable(False)> tdPrehladPlatieb = 2
+    End Enum
+
+    Public Enum eAudiovysielanieVlastny
+        <Browsable(False)> audiovysielanie = 1
+    End Enum
 End Namespace
