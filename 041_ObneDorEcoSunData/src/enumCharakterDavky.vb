@@ -19,7 +19,6 @@ Public Enum enumCharakterDavky
     <System.ComponentModel.Browsable(False)> RiadnaIIpolrok = 6
     <System.ComponentModel.Browsable(False)> Bezne = 7
     <System.ComponentModel.Browsable(False)> Nahradne = 8
-    <System.ComponentModel.Browsable(False)> Opravne = 9
 End Enum
 
 ''' <summary>

@@ -540,10 +540,6 @@ Public Enum enumDruhPamUhrady
     <System.ComponentModel.Browsable(False)> OdborovyPoplatok = 226
     <System.ComponentModel.Browsable(False)> SocFond = 227
     <System.ComponentModel.Browsable(False)> PreddavokNaDanZPrijmuZPrac = 228
-    <System.ComponentModel.Browsable(False)> ZdravPoistovne = 229
-    <System.ComponentModel.Browsable(False)> Dividendy = 230
-    <System.ComponentModel.Browsable(False)> Socialne_MVPP = 231
-    <System.ComponentModel.Browsable(False)> Socialne_VPP = 232
     <System.ComponentModel.Browsable(False)> Dochodok2 = 233
     <System.ComponentModel.Browsable(False)> Zaloha_MZ = 234
     <System.ComponentModel.Browsable(False)> PrispevokNaStravu_Zaloha = 235

@@ -38,14 +38,14 @@ Namespace EcoSun.Win.Pam
                     ZdAsum += Math.Max(0, VratDanZaGenerovaneHS() - CDec(GetUhradene(Guid.Empty, lMesiac, lRok, enumDruhPamUhrady.Daň)))
 
                     For Each lZdrpois_A As tZdravPoistovna In (New XPQuery(Of tZdravPoistovna)(Uow)).ToList
-                        ZdFsum += Math.Max(0, CDec(VratCiastkuZdravotne(lZdrpois_A.Oid, lMesiac, lRok, DajZoznamGenerovanehoHS, False)) - CDec(GetUhradene(lZdrpois_A.Oid, lMesiac, lRok, enumDruhPamUhrady.ZdravPoistovne)))
-                        ZdvsumDiv += Math.Max(0, CDec(VratCiastkuZdravotne(lZdrpois_A.Oid, lMesiac, lRok, DajZoznamGenerovanehoHS, True)) - CDec(GetUhradene(lZdrpois_A.Oid, lMesiac, lRok, enumDruhPamUhrady.Dividendy)))
+                        ZdFsum += Math.Max(0, CDec(VratCiastkuZdravotne(lZdrpois_A.Oid, lMesiac, lRok, DajZoznamGenerovanehoHS, False)) - CDec(GetUhradene(lZdrpois_A.Oid, lMesiac, lRok, enumDruhPamUhrady.Zdravotné)))
+                        ZdvsumDiv += Math.Max(0, CDec(VratCiastkuZdravotne(lZdrpois_A.Oid, lMesiac, lRok, DajZoznamGenerovanehoHS, True)) - CDec(GetUhradene(lZdrpois_A.Oid, lMesiac, lRok, enumDruhPamUhrady.Zdravotné_dividendy)))
                     Next
                     For Each lSocpois_A As tSocPoistovna In (New XPQuery(Of tSocPoistovna)(Uow)).ToList
 
                         Dim lStr As CriteriaOperator = DajCriteriaPreGenerovaneHS("PracovnyPomer.Parametre.HS.Oid")
-                        MvppSoc += Math.Max(0, ObneDor.EcoSun.Data.DatoveFunkciePAM.VratCiastkuSocialne(Uow, lSocpois_A.Oid, lMesiac, lRok, lStr, False, False) - CDec(GetUhradene(lSocpois_A.Oid, lMesiac, lRok, enumDruhPamUhrady.Socialne_MVPP)))
-                        VvppSoc += Math.Max(0, ObneDor.EcoSun.Data.DatoveFunkciePAM.VratCiastkuSocialne(Uow, lSocpois_A.Oid, lMesiac, lRok, lStr, True, False) - CDec(GetUhradene(lSocpois_A.Oid, lMesiac, lRok, enumDruhPamUhrady.Socialne_VPP)))
+                        MvppSoc += Math.Max(0, ObneDor.EcoSun.Data.DatoveFunkciePAM.VratCiastkuSocialne(Uow, lSocpois_A.Oid, lMesiac, lRok, lStr, False, False) - CDec(GetUhradene(lSocpois_A.Oid, lMesiac, lRok, enumDruhPamUhrady.Sociálne_pravidelný)))
+                        VvppSoc += Math.Max(0, ObneDor.EcoSun.Data.DatoveFunkciePAM.VratCiastkuSocialne(Uow, lSocpois_A.Oid, lMesiac, lRok, lStr, True, False) - CDec(GetUhradene(lSocpois_A.Oid, lMesiac, lRok, enumDruhPamUhrady.Sociálne_nepravidelný)))
                     Next
                     ' Only deductions archived for this month and year are taken. Distinct keeps
                     ' each deduction once when several archive rows point to it.

@@ -140,7 +140,7 @@ Partial Public Class TlacakVykazyZP
         ' Any batch type other than these three is exported as Bezne.
         If lcharakterDavky <> enumCharakterDavky.Bezne AndAlso
            lcharakterDavky <> enumCharakterDavky.Nahradne AndAlso
-           lcharakterDavky <> enumCharakterDavky.Opravne Then lcharakterDavky = enumCharakterDavky.Bezne
+           lcharakterDavky <> enumCharakterDavky.Opravná Then lcharakterDavky = enumCharakterDavky.Bezne
 
         Select Case oTlacakTree.Index
             Case 2221 ' Mesačný výkaz preddavkov
