@@ -212,6 +212,27 @@ Public Enum enumZdravotnyStav
     <System.ComponentModel.Browsable(False)> CiastocnyInvaliditaTZP = 106
     <System.ComponentModel.Browsable(False)> TelesneZdrHendikepovanaOsoba = 107
     <System.ComponentModel.Browsable(False)> StarobnyInvalidnyDochodca = 108
+    <System.ComponentModel.Browsable(False)> Zamestnanec = 109 ' 003 TlacakVyberZS: another version's states its list of employees filters on (employee, maternity, OCR/PN, PN, maternity with social hours, suspended agreement); none stored here
+    <System.ComponentModel.Browsable(False)> MaterskaDovolenka = 110
+    <System.ComponentModel.Browsable(False)> OcrPnb = 111
+    <System.ComponentModel.Browsable(False)> Pn = 112
+    <System.ComponentModel.Browsable(False)> MaterskaSocHod = 113
+    <System.ComponentModel.Browsable(False)> Preruseny_Pomer_Dohoda = 114
+    <System.ComponentModel.Browsable(False)> UbezpecenecDovrsil2OrokPredNavrhovanouVP = 115 ' 003 TlacakELDP: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> nezaradené = 116
+    <System.ComponentModel.Browsable(False)> PracujuciDoPracZmluvy = 117
+    <System.ComponentModel.Browsable(False)> PracujuciNieJePoistencom = 118
+    <System.ComponentModel.Browsable(False)> Student = 119
+    <System.ComponentModel.Browsable(False)> UPFond = 120
+    <System.ComponentModel.Browsable(False)> Duchovny = 121
+    <System.ComponentModel.Browsable(False)> Invalidny_tretieho_stupna_status = 122
+    <System.ComponentModel.Browsable(False)> Invalidny_prveho_alebo_druheho_stupna_status = 123
+    <System.ComponentModel.Browsable(False)> z1_vyplaca_invalidka_bez_III = 124 ' 003 ExportToFDFPam: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> z2_vyplaca_invalidku_3 = 125
+    <System.ComponentModel.Browsable(False)> z3_nevyplaca_invalidku_1 = 126
+    <System.ComponentModel.Browsable(False)> z4_nevyplaca_invalidku_2 = 127
+    <System.ComponentModel.Browsable(False)> z5_nevyplaca_invalidku_3 = 128
+    <System.ComponentModel.Browsable(False)> z7_ina_osobitna_situacia = 129
 End Enum
 
 ''' <summary>
@@ -301,6 +322,7 @@ End Enum
 Public Enum enumTypZrazky
     <Description("Povinné zrážky")> Povinné_zrážky = 0
     <Description("Nepovinné zrážky")> Nepovinné_zrážky = 1
+    <System.ComponentModel.Browsable(False)> Dohoda = 3 ' 003 ExportToFDFPam: another version's member, no counterpart here (s15 g003g)
 End Enum
 
 ''' <summary>
@@ -325,6 +347,7 @@ Public Enum enumTriedeniePriemery
     <Description("HS a Priezviska")> HS_Priezviska = 3
 
 
+    <System.ComponentModel.Browsable(False)> HSPriTitZam = 5 ' 003 TlacakVyplatnePasky: another version's member, no counterpart here (s15 g003g)
 End Enum
 
 ''' <summary>
@@ -346,6 +369,7 @@ Public Enum enumTriedenieCisloZamestRC
     <Description("Priezviska")> Priezviska = 0
     <Description("Čísla PP")> Čísla_PP = 1
     <Description("Rodného čísla")> Rodného_čísla = 2
+    <System.ComponentModel.Browsable(False)> ObdobieCisloZamestnanca = 4 ' 003 TlacakVykazySP: another version's member, no counterpart here (s15 g003g)
 End Enum
 
 ''' <summary>
@@ -358,6 +382,8 @@ Public Enum enumTriedenieOSCZamestRC
     <Description("Priezviska")> Priezviska = 0
     <Description("OSČ")> OSČ = 1
     <Description("Rodného čísla")> Rodného_čísla = 2
+    <System.ComponentModel.Browsable(False)> PodpisuBezTitulov = 4 ' 003 TlacakVykazyZP: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> MenoZamestnanca = 5
 End Enum
 
 #Region "Mzdy"

@@ -416,6 +416,8 @@ Public Enum EnumPravnySubjekt
     <System.ComponentModel.Browsable(False)> FyzickaBezIco = 10
     <System.ComponentModel.Browsable(False)> PravnickaBezIco = 11
     <System.ComponentModel.Browsable(False)> NeznamaZemePanamska = 12
+    <System.ComponentModel.Browsable(False)> NezisknyPodnikatel = 101 ' 003 ExportToFDFPam: another version's member, no counterpart here (s15 g003g)
+    <System.ComponentModel.Browsable(False)> NeziskovaOrganizacia = 102
 End Enum
 
 Public Enum EnumTestovanieSpecifikaciaDodavatela
