@@ -57,7 +57,7 @@ Partial Public Class ImportIneCsv_Pelmevex
     Fw.Win.AplikaciaWin.AktualizujProgress(pSubor.FullName, String.Empty, vCntRiadkov.ToString, -1, True, False)
 
     ' Vytvorenie pomocných objektov
-    Dim vUoW As New Data.UnitOfWorkEcoSun(AplikaciaData)
+    Dim vUoW As Data.UnitOfWorkEcoSun = NovyUowImportu()
 
     Dim mDokladVE As Data.tDokladVE = Nothing
     Dim mPolozkaVE As Data.tPolFS = Nothing

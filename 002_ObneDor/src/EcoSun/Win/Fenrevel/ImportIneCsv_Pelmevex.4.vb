@@ -50,7 +50,7 @@ Partial Public Class ImportIneCsv_Pelmevex
             ' Only the EU type gets warehouses. Protisklad is the first warehouse that differs
             ' from Sklad.
             If typKod = 253 Then
-                CType(doklad, tDokladPIVI).Sklad = Sklad(Uow)
+                CType(doklad, tDokladPIVI).Sklad = ParamSklad(Uow)
                 CType(doklad, tDokladPIVI).Protisklad = New XPQuery(Of tSklad)(Uow).Where(Function(s) s IsNot doklad.Sklad).FirstOrDefault()
             End If
 
@@ -175,7 +175,7 @@ Partial Public Class ImportIneCsv_Pelmevex
             Polozka.Vydaj = Convert.ToDecimal(ChrTran(pRiadok.Split(CChar(";"))(10), ".", ","))
             Polozka.Vydaj_mj = Convert.ToDecimal(ChrTran(pRiadok.Split(CChar(";"))(10), ".", ","))
             Polozka.CenaDph = Convert.ToDecimal(ChrTran(pRiadok.Split(CChar(";"))(8), ".", ","))
-            PrepoctyOasis.VypocitajCenyZhora(Polozka.CenaBezDph, Polozka.CenaDph, Polozka.DphSadzba.Percento, eCharakterCeny.SDPH, eZaokruhlenie.BezZaokr, False)
+            PrepoctyOasis.VypocitajCenyZhora(Polozka.CenaBezDph, Polozka.CenaDph, Polozka.DphSadzba.Percento, eCharakterCeny.Maloobchodná, eZaokruhlenie.BezZaokr, False)
         End If
 
 

@@ -263,7 +263,7 @@ Partial Public Class ImportIneCsv_Pelmevex
     Dim JeJeduciStroj As String = stlpce(10)
     Dim CisloJednejKarty As String = stlpce(12)
     Dim SkladOid As Guid = ParamSkladOid
-    Dim Sklad As tSklad = Me(Uow)
+    Dim Sklad As tSklad = ParamSklad(Uow)
 
     Dim Karta As tKarta = New XPQuery(Of tKarta)(Uow).Where(Function(k) k.Sklad Is Sklad AndAlso k.Katalog.Cislo = VykazCislo).FirstOrDefault()
     If Karta Is Nothing Then

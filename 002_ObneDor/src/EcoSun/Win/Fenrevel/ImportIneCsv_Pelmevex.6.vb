@@ -122,10 +122,10 @@ Partial Public Class ImportIneCsv_Pelmevex
             ' Charakter 30 gets a non-stock card, and any other value gets a stock card.
             If Katalog.Charakter = 30 Then
                 tmpKarta = New tKartaNeskladova(UowTemp)
-                tmpKarta.Typ = eTypKarty.Neskladova
+                tmpKarta.Typ = eTypKarty.Neskladová
             Else
                 tmpKarta = New tKartaSkladova(UowTemp)
-                tmpKarta.Typ = eTypKarty.Skladova
+                tmpKarta.Typ = eTypKarty.Tovar
             End If
 
             tmpKarta.Katalog = Katalog
