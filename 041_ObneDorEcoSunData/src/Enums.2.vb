@@ -325,6 +325,11 @@ Public Enum eFakturaStavPrijatia
     <Description("Nebude sa importovať")> NebudeSaImportovat = 202
     <Description("Importovanie zlyhalo")> ImportovanieZlyhalo = 203
     <Description("Naimportovaná do faktúr")> Naimportovana = 204
+    ' s15g002r: states of the other version's e-invoice dialog (002 eFakturaDialog)
+    <System.ComponentModel.Browsable(False)> <Description("Stiahnutá")> Stiahnuta = 101
+    <System.ComponentModel.Browsable(False)> <Description("Importovaná")> Importovane = 102
+    <System.ComponentModel.Browsable(False)> <Description("Schválená")> Schvalene = 205
+    <System.ComponentModel.Browsable(False)> <Description("Zaúčtovaná")> Zauctovane = 206
 End Enum
 
 Public Enum eFakturaStavDorucenia
@@ -336,6 +341,8 @@ Public Enum eFakturaStavDorucenia
     ''' insert states without renumbering.
     ''' </summary>
     <Description("Pripravená na odoslanie")> PripravenaNaOdoslanie = 100
+    ' s15g002r: the other version's e-invoice dialog (002 eFakturaDialog) exports XML without sending
+    <System.ComponentModel.Browsable(False)> <Description("Exportovaná")> Exportovana = 120
     <Description("Nebude sa odosielať")> NebudeSaOdosielat = 150
     <Description("Odosiela sa")> Odosielana = 175
     <Description("Chyba validácie pred odosielaním")> ChybaValidaciePredOdoslielanim = 200

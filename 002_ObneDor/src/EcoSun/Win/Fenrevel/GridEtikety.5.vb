@@ -235,7 +235,7 @@ Partial Public Class GridEtikety
             End If
             If TypeOf pKarta Is tKartaNeskladova Then
                 Dim lKartaNesk = CType(pKarta, tKartaNeskladova)
-                If (lKartaNesk.Typ = eTypKarty.Sada AndAlso (lKartaNesk.VypocetCenySady = eVypocetCenySady.SucetPoloziek Or lKartaNesk.VypocetCenySady = eVypocetCenySady.HodnotaKomponentov)) Then
+                If (lKartaNesk.Typ = eTypKarty.Sada AndAlso (lKartaNesk.VypocetCenySady = eVypocetCenySady.CenaZKomponent Or lKartaNesk.VypocetCenySady = eVypocetCenySady.CenaZKomponent)) Then
                     lCena = lKartaNesk.CenaKomponentov
                     If ltParEtikety.CenaSDph Then
                         Dim lCenaBezDph As Decimal = lCena

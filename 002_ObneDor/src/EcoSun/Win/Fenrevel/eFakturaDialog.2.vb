@@ -52,11 +52,11 @@ Partial Public Class eFakturaDialog
 		End Set
 	End Property
 
-	Private Property ZoznamSuborovPreImport As List(Of (SubNazov As String, FullNazov As String))
+	Private Property ZoznamSuborovPreImport As List(Of (Priecinok As String, Subor As String))
 		Get
 			Return _ZoznamSuborovPreImport
 		End Get
-		Set(value As List(Of (SubNazov As String, FullNazov As String)))
+		Set(value As List(Of (Priecinok As String, Subor As String)))
 			_ZoznamSuborovPreImport = value
 		End Set
 	End Property

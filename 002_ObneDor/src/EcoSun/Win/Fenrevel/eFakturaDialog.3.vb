@@ -74,7 +74,7 @@ Partial Public Class eFakturaDialog
 
         BCheckEditExportovatPodlaOznaceniaVyber.Checked = True
 
-        BRadioGroupInformacnePolozky.EditValue = ePeppolExportInformacnychPoloziek.Dynamicky
+        BRadioGroupInformacnePolozky.EditValue = ePeppolExportInformacnychPoloziek.PoznamkaHlavicky
 
         BindImageComboBoxEditEnum(BImageComboBoxEditExportOznacenie, GetType(eTypVyberu), String.Empty, Nothing, False)
         BImageComboBoxEditExportOznacenie.OdstranItem(eTypVyberu.Zvolene)

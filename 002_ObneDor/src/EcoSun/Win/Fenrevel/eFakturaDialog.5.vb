@@ -91,31 +91,31 @@ Partial Public Class eFakturaDialog
                         ' Only rows marked with "X" are taken here. The next mode uses the current
                         ' user's Id in OznacVx, and ColumnFilterMixNezoz takes every FA document
                         ' of the movement type.
-                        zoznamDokladov.AddRange(From d In New XPQuery(Of tDokladVE)(Uow) Where d.Tpoh = eTpoh.Vydajka AndAlso d.FA AndAlso d.OznacX = "X")
+                        zoznamDokladov.AddRange(From d In New XPQuery(Of tDokladVE)(Uow) Where d.Tpoh = eTpoh.VE AndAlso d.FA AndAlso d.OznacX = "X")
                     End If
 
                     If Param_Export_Filter_ExportovatTypDoklPDF Then
-                        zoznamDokladov.AddRange(From d In New XPQuery(Of tDokladPDFV)(Uow) Where d.Tpoh = eTpoh.VydajkyPonukyOdberatelom AndAlso d.FA AndAlso d.OznacX = "X")
+                        zoznamDokladov.AddRange(From d In New XPQuery(Of tDokladPDFV)(Uow) Where d.Tpoh = eTpoh.PDFV AndAlso d.FA AndAlso d.OznacX = "X")
                     End If
 
                 Case Fw.Data.eTypVyberu.ColumnFilterMixVsetky
                     Dim idUzivatela = CType(CType(ADE, Fw.Data.AplikaciaData).AktualnyUzivatel, Fw.Data.tUzivatelBase).Id
 
                     If Param_Export_Filter_ExportovatTypDoklFA Then
-                        zoznamDokladov.AddRange(From d In New XPQuery(Of tDokladVE)(Uow) Where d.Tpoh = eTpoh.Vydajka AndAlso d.FA AndAlso d.OznacVx.Contains(idUzivatela))
+                        zoznamDokladov.AddRange(From d In New XPQuery(Of tDokladVE)(Uow) Where d.Tpoh = eTpoh.VE AndAlso d.FA AndAlso d.OznacVx.Contains(idUzivatela))
                     End If
 
                     If Param_Export_Filter_ExportovatTypDoklPDF Then
-                        zoznamDokladov.AddRange(From d In New XPQuery(Of tDokladPDFV)(Uow) Where d.Tpoh = eTpoh.VydajkyPonukyOdberatelom AndAlso d.FA AndAlso d.OznacVx.Contains(idUzivatela))
+                        zoznamDokladov.AddRange(From d In New XPQuery(Of tDokladPDFV)(Uow) Where d.Tpoh = eTpoh.PDFV AndAlso d.FA AndAlso d.OznacVx.Contains(idUzivatela))
                     End If
 
                 Case Fw.Data.eTypVyberu.ColumnFilterMixNezoz
                     If Param_Export_Filter_ExportovatTypDoklFA Then
-                        zoznamDokladov.AddRange(From d In New XPQuery(Of tDokladVE)(Uow) Where d.Tpoh = eTpoh.Vydajka AndAlso d.FA)
+                        zoznamDokladov.AddRange(From d In New XPQuery(Of tDokladVE)(Uow) Where d.Tpoh = eTpoh.VE AndAlso d.FA)
                     End If
 
                     If Param_Export_Filter_ExportovatTypDoklPDF Then
-                        zoznamDokladov.AddRange(From d In New XPQuery(Of tDokladPDFV)(Uow) Where d.Tpoh = eTpoh.VydajkyPonukyOdberatelom AndAlso d.FA)
+                        zoznamDokladov.AddRange(From d In New XPQuery(Of tDokladPDFV)(Uow) Where d.Tpoh = eTpoh.PDFV AndAlso d.FA)
                     End If
 
             End Select
@@ -133,9 +133,9 @@ Partial Public Class eFakturaDialog
 
             ' aj tie ktoré sa podľa kritérií majú exportovať alebo nie
             ' varianty eFakturaPovinnostOdoslat
-            zoznamDokladov = zoznamDokladov.Where(Function(d) d.eFakturaPovinnostOdoslat = eEfakturaPovinnostOdoslat.OprávnenéExportovať OrElse
-                                                               (d.eFakturaPovinnostOdoslat = eEfakturaPovinnostOdoslat.AutoVyhodnotiť AndAlso
-                                                                {eEfakturaPovinnostAutoVyhodnotenie.NeupresnenéAleNaJednotlivo, eEfakturaPovinnostAutoVyhodnotenie.Oprávnený}.Contains(d.eFakturaPovinnostAutoVyhodnotenie)
+            zoznamDokladov = zoznamDokladov.Where(Function(d) d.eFakturaPovinnostOdoslat = eEfakturaPovinnostOdoslat.Odoslat_UrcenePouzivatelom OrElse
+                                                               (d.eFakturaPovinnostOdoslat = eEfakturaPovinnostOdoslat.RozhodnutAutomaticky AndAlso
+                                                                {eEfakturaPovinnostAutoVyhodnotenie.NieJeJasne_RadsejOdoslat, eEfakturaPovinnostAutoVyhodnotenie.Odoslat}.Contains(d.eFakturaPovinnostAutoVyhodnotenie)
                                                                )
                                                      ).ToList
             If Param_Export_Filter_ExportovatLenDnesneDokl Then
@@ -218,9 +218,9 @@ Partial Public Class eFakturaDialog
                         Dim sval = (dok.DatumSplatnosti.Date - dok.DatumV.Date).Days
                         dok.DatumV = Now
                         Select Case dok.Tpoh
-                            Case eTpoh.VydajkyPonukyOdberatelom
+                            Case eTpoh.PDFV
                                 ' nič
-                            Case eTpoh.Vydajka
+                            Case eTpoh.VE
                                 If (Param_Export_PosunutSplatnostPoPrepisaniDatumuVystavenia) Then
                                     dok.DatumSplatnosti = dok.DatumV.AddDays(sval)
                                 Else

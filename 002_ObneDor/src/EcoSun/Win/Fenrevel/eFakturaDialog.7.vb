@@ -394,7 +394,7 @@ Partial Public Class eFakturaDialog
         If TypeOf doklad Is tDokladVE Then
             Dim lDokladVe = DirectCast(doklad, tDokladVE)
             lPanelGrid = New uPanelGridVe
-            lGridTyp = ePanelGridTyp.DokladVe_38_Faktury_MIGR
+            lGridTyp = FakturaTlacakFV.SK
         ElseIf TypeOf doklad Is tDokladPDFV Then
             lPanelGrid = New uPanelGridPDFV
             lGridTyp = 191
@@ -411,7 +411,7 @@ Partial Public Class eFakturaDialog
 
         ' Invoices take their report from the FA selection, and every other supported type takes
         ' it from the advance-invoice selection.
-        Dim lLookUp = If(lGridTyp = ePanelGridTyp.DokladVe_38_Faktury_MIGR, BLookUpEditPdfFA, BLookUpEditPdfPreddavok)
+        Dim lLookUp = If(lGridTyp = FakturaTlacakFV.SK, BLookUpEditPdfFA, BLookUpEditPdfPreddavok)
         Dim lMyReport = Me.DajPdfZostavu(lLookUp, lGridTyp)
 
         Dim lPDF = SpolFunES.AutomatGenerovaniePDF_v2(lPanelGrid, lGridTyp, doklad, lMyReport)

@@ -789,9 +789,9 @@ Partial Class eFakturaDialog
         Me.BRadioGroupInformacnePolozky.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.BRadioGroupInformacnePolozky.Properties.Appearance.Options.UseBackColor = True
         Me.BRadioGroupInformacnePolozky.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.BRadioGroupInformacnePolozky.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(ObneDor.EcoSun.Data.Peppol.ePeppolExportInformacnychPoloziek.Neexportovat, "Neexportovať"), New DevExpress.XtraEditors.Controls.RadioGroupItem(ObneDor.EcoSun.Data.Peppol.ePeppolExportInformacnychPoloziek.Nula, "Vložiť ako nulovú položku"), New DevExpress.XtraEditors.Controls.RadioGroupItem(ObneDor.EcoSun.Data.Peppol.ePeppolExportInformacnychPoloziek.Poznamka, "Vložiť do poznámky hlavičky dokladu")})
+        Me.BRadioGroupInformacnePolozky.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(ObneDor.EcoSun.Data.Peppol.ePeppolExportInformacnychPoloziek.Neexportovat, "Neexportovať"), New DevExpress.XtraEditors.Controls.RadioGroupItem(ObneDor.EcoSun.Data.Peppol.ePeppolExportInformacnychPoloziek.NulovaPolozka, "Vložiť ako nulovú položku"), New DevExpress.XtraEditors.Controls.RadioGroupItem(ObneDor.EcoSun.Data.Peppol.ePeppolExportInformacnychPoloziek.PoznamkaHlavicky, "Vložiť do poznámky hlavičky dokladu")})
         Me.BRadioGroupInformacnePolozky.Properties.ItemsLayout = DevExpress.XtraEditors.RadioGroupItemsLayout.Flow
-        Me.BRadioGroupInformacnePolozky.EditValue = ObneDor.EcoSun.Data.Peppol.ePeppolExportInformacnychPoloziek.Poznamka
+        Me.BRadioGroupInformacnePolozky.EditValue = ObneDor.EcoSun.Data.Peppol.ePeppolExportInformacnychPoloziek.PoznamkaHlavicky
         Me.BRadioGroupInformacnePolozky.Size = New System.Drawing.Size(825, 27)
         Me.BRadioGroupInformacnePolozky.StyleController = Me.BLayoutControlMain
         Me.BRadioGroupInformacnePolozky.TabIndex = 83

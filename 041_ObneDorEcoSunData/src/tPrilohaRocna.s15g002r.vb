@@ -1,0 +1,17 @@
+Imports ObneDor.Fw.Base
+
+' s15g002r: the agenda (application part) a yearly attachment belongs to, which 002's e-invoice
+' dialog (eFakturaDialog) sets on the PDF it attaches to a document.
+Partial Public Class tPrilohaRocna
+
+    Private _agenda As eAplikaciaTyp
+    Public Property Agenda As eAplikaciaTyp
+        Get
+            Return _agenda
+        End Get
+        Set(value As eAplikaciaTyp)
+            SetPropertyValue(Of eAplikaciaTyp)(NameOf(Agenda), _agenda, value)
+        End Set
+    End Property
+
+End Class
