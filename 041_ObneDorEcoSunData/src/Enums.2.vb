@@ -293,6 +293,8 @@ Public Enum eEfakturaVysledokPokusu
     DefinitivneOdmietnuty = 20
     VysledokNeznamy = 30
     KonfliktIdempotencie = 40
+    ' s15g002r: the other version's send window (002 EfakturyOdoslanieWin) handles it with VysledokNeznamy
+    <System.ComponentModel.Browsable(False)> ChybaInfrastruktury = 50
 End Enum
 
 Public Enum eEfakturaStavOdoslaniaVE

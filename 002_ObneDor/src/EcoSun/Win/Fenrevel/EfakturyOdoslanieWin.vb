@@ -174,8 +174,8 @@ Namespace EcoSun.Win.Fenrevel
 					' A failure after the send began must not leave Processing behind.
 					' ReceiveOnPostar blocks the next attempt until the audit proves a definitive
 					' rejection. This uses the document's own unit of work.
-					If dok.eFakturaOdoslanie IsNot Nothing AndAlso dok.eFakturaOdoslanie.Stav = eFakturaStavDorucenia.Processing Then
-						dok.eFakturaOdoslanie.Stav = eFakturaStavDorucenia.ReceiveOnPostar
+					If dok.eFakturaOdoslanie IsNot Nothing AndAlso dok.eFakturaOdoslanie.Stav = eFakturaStavDorucenia.Odosielana Then
+						dok.eFakturaOdoslanie.Stav = eFakturaStavDorucenia.VysledokOdoslaniaNeznamy
 						CType(dok, XpoEcoSun).Uow.CommitChanges()
 					End If
 				Finally
@@ -251,10 +251,10 @@ Namespace EcoSun.Win.Fenrevel
 			If efa Is Nothing Then Return True
 
 			Select Case efa.Stav
-				Case eFakturaStavDorucenia.Processing
+				Case eFakturaStavDorucenia.Odosielana
 					Return ObnovRozpracovanyPokus(dok, efa)
 
-				Case eFakturaStavDorucenia.ReceiveOnPostar
+				Case eFakturaStavDorucenia.VysledokOdoslaniaNeznamy
 					If JeLegacyPokusDefinitivneOdmietnuty(efa) Then
 						ZacniNovyPokus(efa, dok.CisloFa.ToString)
 						Return True
@@ -262,14 +262,14 @@ Namespace EcoSun.Win.Fenrevel
 					ZobrazNeznamyVysledok(dok)
 					Return False
 
-				Case eFakturaStavDorucenia.UploadFailed, eFakturaStavDorucenia.ReceivedPartialSuccess
+				Case eFakturaStavDorucenia.ChybaOdoslania, eFakturaStavDorucenia.DefinitivneOdmietnuta
 					If JeLegacyPokusDefinitivneOdmietnuty(efa) Then
 						ZacniNovyPokus(efa, dok.CisloFa.ToString)
 					Else
 						' Without a definitive rejection under the current key, resending could
 						' create a duplicate. The record is parked as unknown and the document is
 						' skipped.
-						efa.Stav = eFakturaStavDorucenia.ReceiveOnPostar
+						efa.Stav = eFakturaStavDorucenia.VysledokOdoslaniaNeznamy
 						Uow.CommitChanges()
 						ZobrazNeznamyVysledok(dok)
 						Return False
@@ -286,12 +286,12 @@ Namespace EcoSun.Win.Fenrevel
 				' time descending.
 				Dim posledna As tEfakturaUdalost = udalosti(0)
 				Select Case DajVysledokUdalosti(posledna, efa.IdempotencyKey)
-					Case eEfakturaVysledokPokusu.PrijateEposta
+					Case eEfakturaVysledokPokusu.PrijatyPostarom
 						' The accepted event's stored response restores ProviderDocumentId without
 						' contacting the provider again.
 						Dim response As DocSendResponse = JsonConvert.DeserializeObject(Of DocSendResponse)(posledna.ResponseValue)
 						efa.ProviderDocumentId = response.ProviderDocumentId
-						efa.Stav = eFakturaStavDorucenia.ReceivedOnPostar
+						efa.Stav = eFakturaStavDorucenia.OdoslanaAPrijataPostarom
 						Uow.CommitChanges()
 						PridajVysledok(ErrorType.Information, $"{dok.CisloFa}, {CType(dok, tDokladFenrevelShop).Organizacia.Nazov}", "Predchádzajúce prijatie eFaktúry ePoštárom bolo obnovené z auditu.", "Už odoslané")
 						Return False
@@ -305,7 +305,7 @@ Namespace EcoSun.Win.Fenrevel
 
 			' No audit event with a conclusive result under the current key, so the outcome stays
 			' unknown. The record is parked in ReceiveOnPostar and no resend happens.
-			efa.Stav = eFakturaStavDorucenia.ReceiveOnPostar
+			efa.Stav = eFakturaStavDorucenia.VysledokOdoslaniaNeznamy
 			Uow.CommitChanges()
 			ZobrazNeznamyVysledok(dok)
 			Return False
@@ -318,7 +318,7 @@ Namespace EcoSun.Win.Fenrevel
 			efa.IdempotencyKey = Guid.NewGuid.ToString("D")
 			efa.DatumOdoslania = DateTime.Now
 			efa.ProviderDocumentId = String.Empty
-			efa.Stav = eFakturaStavDorucenia.Ready
+			efa.Stav = eFakturaStavDorucenia.PripravenaNaOdoslanie
 			Log($"ZacniNovyPokus(): doklad={cisloDokladu}, definitívne odmietnutý pokus {povodnyKey} bol ukončený, nový idempotencyKey={efa.IdempotencyKey}")
 		End Sub
 
@@ -332,7 +332,7 @@ Namespace EcoSun.Win.Fenrevel
 		Private Shared Function DajVysledokUdalosti(udalost As tEfakturaUdalost, idempotencyKey As String) As eEfakturaVysledokPokusu
 			' An event that logged an exception, or a record without a key, cannot prove an
 			' outcome and stays unknown.
-			If udalost Is Nothing OrElse String.IsNullOrWhiteSpace(idempotencyKey) OrElse Not String.IsNullOrWhiteSpace(udalost.Exception) Then Return eEfakturaVysledokPokusu.NeznamyVysledok
+			If udalost Is Nothing OrElse String.IsNullOrWhiteSpace(idempotencyKey) OrElse Not String.IsNullOrWhiteSpace(udalost.Exception) Then Return eEfakturaVysledokPokusu.VysledokNeznamy
 
 			Try
 				Dim requestJson As JObject = JObject.Parse(udalost.RequestValue)
@@ -340,11 +340,11 @@ Namespace EcoSun.Win.Fenrevel
 				' Only an event whose logged request carried the record's current idempotency key
 				' counts. Events from an earlier key, or with a missing or non-string key, give an
 				' unknown result.
-				If idempotencyToken Is Nothing OrElse idempotencyToken.Type <> JTokenType.String OrElse Not String.Equals(CStr(idempotencyToken), idempotencyKey, StringComparison.Ordinal) Then Return eEfakturaVysledokPokusu.NeznamyVysledok
+				If idempotencyToken Is Nothing OrElse idempotencyToken.Type <> JTokenType.String OrElse Not String.Equals(CStr(idempotencyToken), idempotencyKey, StringComparison.Ordinal) Then Return eEfakturaVysledokPokusu.VysledokNeznamy
 
 				Dim statusKod As Integer
 				' The status code is stored as text. A non-numeric value gives an unknown result.
-				If Not Integer.TryParse(udalost.StatusCode, statusKod) Then Return eEfakturaVysledokPokusu.NeznamyVysledok
+				If Not Integer.TryParse(udalost.StatusCode, statusKod) Then Return eEfakturaVysledokPokusu.VysledokNeznamy
 
 				If udalost.Success Then
 					Dim response As DocSendResponse = JsonConvert.DeserializeObject(Of DocSendResponse)(udalost.ResponseValue)
@@ -352,12 +352,12 @@ Namespace EcoSun.Win.Fenrevel
 				End If
 
 				Dim chybaApi As APIError = JsonConvert.DeserializeObject(Of APIError)(udalost.FullError)
-				If chybaApi Is Nothing Then Return eEfakturaVysledokPokusu.NeznamyVysledok
+				If chybaApi Is Nothing Then Return eEfakturaVysledokPokusu.VysledokNeznamy
 				Return EfakturaOdoslaniePravidla.Vyhodnot(APISAPIResult(Of DocSendResponse).FailureFromResponse(CType(statusKod, HttpStatusCode), udalost.ErrorMessage, chybaApi, udalost.FullURL, Nothing))
 			Catch ex As JsonException
-				Return eEfakturaVysledokPokusu.NeznamyVysledok
+				Return eEfakturaVysledokPokusu.VysledokNeznamy
 			Catch ex As ArgumentException
-				Return eEfakturaVysledokPokusu.NeznamyVysledok
+				Return eEfakturaVysledokPokusu.VysledokNeznamy
 			End Try
 		End Function
 
@@ -381,7 +381,7 @@ Namespace EcoSun.Win.Fenrevel
 
 		Private Sub LogValidationError(dok As tDokladFS, sprava As String)
 			Log($"LogValidationError(): doklad {dok.CisloFa}, zápis neúspešnej validácie")
-			dok.eFakturaOdoslanie.Stav = eFakturaStavDorucenia.Validation_Error
+			dok.eFakturaOdoslanie.Stav = eFakturaStavDorucenia.ChybaValidaciePredOdoslielanim
 			Uow.CommitChanges()
 
 			' Validation failures are audited with status 0 and no attachment. No HTTP request is
@@ -403,7 +403,7 @@ Namespace EcoSun.Win.Fenrevel
 			If dok.eFakturaOdoslanie Is Nothing Then
 				dok.eFakturaOdoslanie = New tEfakturaOdoslana(Uow) With {
 					.CisloDokladu = dok.CisloFa.ToString,
-					.Stav = eFakturaStavDorucenia.Ready,
+					.Stav = eFakturaStavDorucenia.PripravenaNaOdoslanie,
 					.DatumOdoslania = DateTime.Now,
 					.IdempotencyKey = Guid.NewGuid.ToString("D"),
 					.DemoRezim = JeDemoRezim,
@@ -481,7 +481,7 @@ Namespace EcoSun.Win.Fenrevel
 				' Processing is committed before the upload starts. If the process dies mid-send,
 				' the next run finds Processing and checks the audit in ObnovRozpracovanyPokus
 				' instead of sending blindly a second time.
-				efa.Stav = eFakturaStavDorucenia.Processing
+				efa.Stav = eFakturaStavDorucenia.Odosielana
 				efa.SaveAndCommit()
 				' odoslanie faktúry
 				Dim odoslanie As APISAPIResult(Of DocSendResponse) = Task.Run(Of APISAPIResult(Of DocSendResponse))(Function() apiClient.PosliXMLFakturu(token.Value, xmlPath, posielajucaSchemeId & ":" & posielajuca, prijimajuca, peppolFa.P001_BT1_ID, efa.IdempotencyKey, efa.DatumOdoslania, jeDobropis)).GetAwaiter.GetResult
@@ -495,9 +495,9 @@ Namespace EcoSun.Win.Fenrevel
 
 				Dim vysledok As eEfakturaVysledokPokusu = EfakturaOdoslaniePravidla.Vyhodnot(odoslanie)
 				Select Case vysledok
-					Case eEfakturaVysledokPokusu.PrijateEposta
+					Case eEfakturaVysledokPokusu.PrijatyPostarom
 						efa.ProviderDocumentId = odoslanie.Value.ProviderDocumentId
-						efa.Stav = eFakturaStavDorucenia.ReceivedOnPostar
+						efa.Stav = eFakturaStavDorucenia.OdoslanaAPrijataPostarom
 						Uow.CommitChanges()
 						Log($"OdosielanieFaktury(): OK, doklad={peppolFa.P001_BT1_ID}, providerDocumentId={efa.ProviderDocumentId}, trvanieMs={trvanieMs}")
 						result = APISAPIResult(Of Object).Success(Nothing, HttpStatusCode.OK, String.Empty, Nothing)
@@ -506,7 +506,7 @@ Namespace EcoSun.Win.Fenrevel
 						' A definitive rejection is stored as ReceivedPartialSuccess. On the next
 						' run PripravOpakovanyPokus confirms it in the audit and starts a new
 						' attempt with a new key.
-						efa.Stav = eFakturaStavDorucenia.ReceivedPartialSuccess
+						efa.Stav = eFakturaStavDorucenia.DefinitivneOdmietnuta
 						efa.SaveAndCommit()
 						Log($"OdosielanieFaktury(): definitívne odmietnuté, doklad={peppolFa.P001_BT1_ID}, status={CInt(odoslanie.StatusCode)}, správa={odoslanie.ErrorMessage}, detail={If(odoslanie.FullError Is Nothing, String.Empty, odoslanie.FullErrorStr)}")
 						If Not odoslanie.IsSuccess Then
@@ -515,10 +515,10 @@ Namespace EcoSun.Win.Fenrevel
 							result = APISAPIResult(Of Object).FailureFromResponse(odoslanie.StatusCode, "ePoštár dokument odmietol.", odoslanie.URL, odoslanie.RequestObject)
 						End If
 
-					Case eEfakturaVysledokPokusu.NeznamyVysledok, eEfakturaVysledokPokusu.ChybaInfrastruktury
+					Case eEfakturaVysledokPokusu.VysledokNeznamy, eEfakturaVysledokPokusu.ChybaInfrastruktury
 						' An unknown outcome or an infrastructure error may still have delivered
 						' the invoice, so a resend is blocked.
-						efa.Stav = eFakturaStavDorucenia.ReceiveOnPostar
+						efa.Stav = eFakturaStavDorucenia.VysledokOdoslaniaNeznamy
 						efa.SaveAndCommit()
 						Log($"OdosielanieFaktury(): výsledok neznámy, doklad={peppolFa.P001_BT1_ID}, typ={vysledok}, status={CInt(odoslanie.StatusCode)}, správa={odoslanie.ErrorMessage}")
 						If Not odoslanie.IsSuccess Then
@@ -530,7 +530,7 @@ Namespace EcoSun.Win.Fenrevel
 					' For the remaining outcomes the request was not sent. Ready allows a later
 					' retry with the same key.
 					Case Else
-						efa.Stav = eFakturaStavDorucenia.Ready
+						efa.Stav = eFakturaStavDorucenia.PripravenaNaOdoslanie
 						efa.SaveAndCommit()
 						Log($"OdosielanieFaktury(): request nebol odoslaný, doklad={peppolFa.P001_BT1_ID}, status={CInt(odoslanie.StatusCode)}, správa={odoslanie.ErrorMessage}")
 						result = odoslanie.AsFailure(Of Object)("")
@@ -540,8 +540,8 @@ Namespace EcoSun.Win.Fenrevel
 				Log($"OdosielanieFaktury(): Error, doklad={peppolFa?.P001_BT1_ID} - {ex}")
 				' Only Processing is demoted. A state already set by the outcome handling above is
 				' kept.
-				If efa IsNot Nothing AndAlso efa.Stav = eFakturaStavDorucenia.Processing Then
-					efa.Stav = eFakturaStavDorucenia.ReceiveOnPostar
+				If efa IsNot Nothing AndAlso efa.Stav = eFakturaStavDorucenia.Odosielana Then
+					efa.Stav = eFakturaStavDorucenia.VysledokOdoslaniaNeznamy
 					efa.SaveAndCommit()
 				End If
 				' The outcome is reported as uncertain with no response received, since the

@@ -4,6 +4,7 @@ Imports ObneDor.EcoSun.Data
 
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class GridEtikety
+Partial Public Class PrehladavanieStitkoveZoznamy
     ' s15g002r: written from its 14 callers (label NajCena30Dni): the lowest price of the last 30 days
     ' (tHistoriaCeny rows changed in that time: the price before and after each change) and the
     ' current price, with or without VAT as the labels print it (ltParEtikety.CenaSDph).
@@ -29,5 +30,6 @@ Partial Public Class GridEtikety
         Return najnizsia
     End Function
 
+End Class
 End Class
 End Namespace

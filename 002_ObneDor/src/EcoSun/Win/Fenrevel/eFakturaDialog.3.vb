@@ -50,7 +50,7 @@ Partial Public Class eFakturaDialog
 
         NaplnTypyDokladovImportu()
 
-        Dim xpCollectionKatalog = New XPCollectionSun(Uow, GetType(tKatalog), New BinaryOperator(tKatalog.Fields.Charakter.PropertyName, 30))
+        Dim xpCollectionKatalog = New XPCollectionSun(Uow, GetType(tKatalog), New BinaryOperator(NameOf(tKatalog.Charakter), 30))
         xpCollectionKatalog.Load()
         Dim xpCollectionSklad = New XPCollectionSun(Uow, GetType(tSklad))
         xpCollectionSklad.Load()
@@ -59,7 +59,7 @@ Partial Public Class eFakturaDialog
         BLookUpEditImportDefaultKartaKtPouzitAkSaZiadnaNenajde.EditValue = xpCollectionKatalog.Cast(Of tKatalog).Where(Function(x) x.Cislo = ".").FirstOrDefault
         ' Defaults to the warehouse with the lowest number.
         BLookUpEditImportovatDoSkladu.EditValue = xpCollectionSklad.Cast(Of tSklad).OrderBy(Function(x) x.Cislo).FirstOrDefault
-        BindXpoLookup(BLookUpEditImportDefaultKartaKtPouzitAkSaZiadnaNenajde, "CisloNazov", xpCollectionKatalog, tKatalog.Fields.Oid.PropertyName, New String() {tKatalog.Fields.Cislo.PropertyName, tKatalog.Fields.Nazov.PropertyName}, Nothing, 0)
+        BindXpoLookup(BLookUpEditImportDefaultKartaKtPouzitAkSaZiadnaNenajde, "CisloNazov", xpCollectionKatalog, tKatalog.Fields.Oid.PropertyName, New String() {NameOf(tKatalog.Cislo), NameOf(tKatalog.Nazov)}, Nothing, 0)
         BindXpoLookup(BLookUpEditImportovatDoSkladu, "CisloNazov", xpCollectionSklad, tSklad.Fields.Oid.PropertyName, New String() {tSklad.Fields.Cislo.PropertyName, tSklad.Fields.Nazov.PropertyName}, Nothing, 0)
 
 

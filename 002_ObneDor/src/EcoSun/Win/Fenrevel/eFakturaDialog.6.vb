@@ -27,7 +27,7 @@ Partial Public Class eFakturaDialog
                 Dim vybraneDokladyNaImport = Application.OpenForms.OfType(Of bXtraForm)().Where(Function(f) f.IsTreeView_Not()).ToList()
                 ' Every open form that passes IsTreeView_Not must be a uPanelGrid, or DirectCast
                 ' throws.
-                Dim aktualneGridy As List(Of uPanelGrid) = vybraneDokladyNaImport.Select(Function(i) DirectCast(i, uPanelGrid)).ToList()
+                Dim aktualneGridy As List(Of uPanelGrid) = vybraneDokladyNaImport.Select(Function(i) i.GridPanel).ToList()
                 For Each agi In aktualneGridy
                     Dim aktualneSelektovaneRiadky = agi.GetObjectsOfSelectedOrFocusedRows(Of XPObjectObneDor).ToList()
                     For Each akdo In aktualneSelektovaneRiadky
