@@ -109,12 +109,12 @@ Public MustInherit Class EfakturyBaseWin
             ' The lock is Shared, so writes from all instances in the process are serialized onto
             ' the same log files.
             SyncLock logZamok
-                Dim adresarEFakury As String = Path.Combine(DataSpolFun.dajCestuLogu(ADE), "eFaktura")
+                Dim adresarEFakury As String = Path.Combine(DataSpolFun.dajCestuLogu(ADE, Nothing), "eFaktura")
                 ' CreateDirectory does nothing if the folder already exists, so calling it on
                 ' every write is harmless.
                 Directory.CreateDirectory(adresarEFakury)
 
-                Using filelogger As IFileLogger = Logger.GetLogger(ADE, "Ecosun", False, True, True, "txt", adresarEFakury)
+                Using filelogger As ObneDor.EcoSun.Data.IFileLogger = Logger.GetLogger(ADE, "Ecosun", False, True, True, "txt", adresarEFakury)
                     filelogger.ReportInfo(text)
                 End Using
             End SyncLock
@@ -239,12 +239,12 @@ Public MustInherit Class EfakturyBaseWin
                         Return "Potvrdenie doručenia obchodnému partnerovi sa nepodarilo overiť."
                     End If
 
-                    Select Case EfakturaStavSpracovania.DajStavDorucenia(CType(response.Value, DocMessageLevelStatusListResponse))
-                        Case eFakturaStavDorucenia.DorucenieV_sieti_AP
+                    Select Case EfakturaStavSpracovania.DajStavDorucenia(CType(CObj(response.Value), DocMessageLevelStatusListResponse))
+                        Case eFakturaStavDorucenia.PrijataObchodnymPartnerom
                             Return "Poštár ohlásil doručenie v sieti (MLS AP); prevzatie do softvéru odberateľa sa tým neoveruje."
-                        Case eFakturaStavDorucenia.Odovzdanie_AB
+                        Case eFakturaStavDorucenia.OdovzdanaObchodnemuPartnerovi
                             Return "Poštár ohlásil odovzdanie bez potvrdenia prevzatia (MLS AB)."
-                        Case eFakturaStavDorucenia.Dorucovanie_zlzyhalo_RE
+                        Case eFakturaStavDorucenia.ChybaDorucovania
                             Return "Poštár ohlásil odmietnutie alebo zlyhanie doručovania (MLS RE); stav pôvodného odoslania zostal zachovaný."
                         Case Else
                             Return "Poštár zatiaľ neposkytol potvrdenie doručenia obchodnému partnerovi."
