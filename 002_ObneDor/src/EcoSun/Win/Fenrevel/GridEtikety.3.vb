@@ -121,7 +121,7 @@ Namespace EcoSun.Win.Fenrevel
         Private Shared Function JeTlacZDoslychFaktur(panel As uPanelGrid) As Boolean
 
             ' AndAlso ensures the cast is reached only when the panel really is a uPanelGridPe.
-            Return TypeOf panel Is uPanelGridPe AndAlso DirectCast(panel, uPanelGridPe).FaSkl = eFaSkl.T_Fa
+            Return TypeOf panel Is uPanelGridPe AndAlso DirectCast(panel, uPanelGridPe).FaSkl = eFaSkl.FA
 
         End Function
 
