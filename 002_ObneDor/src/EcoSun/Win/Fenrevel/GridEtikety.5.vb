@@ -240,7 +240,7 @@ Partial Public Class GridEtikety
                     If ltParEtikety.CenaSDph Then
                         Dim lCenaBezDph As Decimal = lCena
                         PrepoctyOasis.VypocitajCenyZdola(
-                                lCenaBezDph, lCena, If(lKartaNesk.Sklad.NezavislaSadzbaDPH, lKartaNesk.DphSadzba, lKartaNesk.Katalog.DphSadzba), eCharakterCeny.HrubaCena, Uow.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.ZaokruhleniePredajnychCien, False)
+                                lCenaBezDph, lCena, If(lKartaNesk.Sklad.NezavislaSadzbaDPH, lKartaNesk.DphSadzba, lKartaNesk.Katalog.DphSadzba), eCharakterCeny.Maloobchodná, Uow.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.ZaokruhleniePredajnychCien, False)
                     End If
                 End If
             End If
@@ -376,7 +376,7 @@ Partial Public Class GridEtikety
                 If pol.AplikaciaDataEcoSun.SpolocneAppDataEcoSun.DraneTec Then
                     lCenaBezDPHnaDokl *= (1 + (ltParEtikety.Prirazka / 100))
                     lCenaBezDPHnaDokl = DataSpolFun.ZaokruhliMatematickyNaPatkyNaDruhomDesatinnomMieste(lCenaBezDPHnaDokl)
-                    PrepoctyOasis.VypocitajCenyZdola(lCenaBezDPHnaDokl, lCenaNaDoklade, pol.DphSadzba, eCharakterCeny.HrubaCena, eZaokruhlenie.NeZaokruhluj, False)
+                    PrepoctyOasis.VypocitajCenyZdola(lCenaBezDPHnaDokl, lCenaNaDoklade, pol.DphSadzba, eCharakterCeny.Maloobchodná, eZaokruhlenie.NeZaokruhluj, False)
                 Else
                     lCenaNaDoklade *= (1 + (ltParEtikety.Prirazka / 100))
                     PrepoctyOasis.VypocitajCenyZhora(lCenaBezDPHnaDokl, lCenaNaDoklade, pol.DphSadzba, eCharakterCeny.Vydajova, pol.ZaokruhlenieCien(), False)
