@@ -295,6 +295,8 @@ Public Enum eEfakturaVysledokPokusu
     DefinitivneOdmietnuty = 20
     VysledokNeznamy = 30
     KonfliktIdempotencie = 40
+    ' s15g002r: the other version's send window (002 EfakturyOdoslanieWin) handles it with VysledokNeznamy
+    <System.ComponentModel.Browsable(False)> ChybaInfrastruktury = 50
 End Enum
 
 Public Enum eEfakturaStavOdoslaniaVE
@@ -327,6 +329,11 @@ Public Enum eFakturaStavPrijatia
     <Description("Nebude sa importovať")> NebudeSaImportovat = 202
     <Description("Importovanie zlyhalo")> ImportovanieZlyhalo = 203
     <Description("Naimportovaná do faktúr")> Naimportovana = 204
+    ' s15g002r: states of the other version's e-invoice dialog (002 eFakturaDialog)
+    <System.ComponentModel.Browsable(False)> <Description("Stiahnutá")> Stiahnuta = 101
+    <System.ComponentModel.Browsable(False)> <Description("Importovaná")> Importovane = 102
+    <System.ComponentModel.Browsable(False)> <Description("Schválená")> Schvalene = 205
+    <System.ComponentModel.Browsable(False)> <Description("Zaúčtovaná")> Zauctovane = 206
 End Enum
 
 Public Enum eFakturaStavDorucenia
@@ -338,6 +345,8 @@ Public Enum eFakturaStavDorucenia
     ''' insert states without renumbering.
     ''' </summary>
     <Description("Pripravená na odoslanie")> PripravenaNaOdoslanie = 100
+    ' s15g002r: the other version's e-invoice dialog (002 eFakturaDialog) exports XML without sending
+    <System.ComponentModel.Browsable(False)> <Description("Exportovaná")> Exportovana = 120
     <Description("Nebude sa odosielať")> NebudeSaOdosielat = 150
     <Description("Odosiela sa")> Odosielana = 175
     <Description("Chyba validácie pred odosielaním")> ChybaValidaciePredOdoslielanim = 200
