@@ -90,8 +90,8 @@ Public Class XPCollectionSun
 
 #Region "Nove konstruktory"
 
-    Public Sub New(ByVal lSession As DevExpress.Xpo.Session, ByVal lType As System.Type)
-        MyBase.New(lSession, lType)
+    Public Sub New(ByVal session As DevExpress.Xpo.Session, ByVal objectType As System.Type)
+        MyBase.New(session, objectType)
     End Sub
 #End Region
 

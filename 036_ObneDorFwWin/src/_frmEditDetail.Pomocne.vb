@@ -172,8 +172,8 @@ Partial Public Class _frmEditDetail
 
 #Region "Binding to the edited object"
     ''' <summary>Binds a date editor to a property of the object.</summary>
-    Public Sub BindXpoDateEdit(ByVal ctrl As Object, ByVal vlastnost As String)
-        Naviaz(TryCast(ctrl, Control), "EditValue", vlastnost)
+    Public Sub BindXpoDateEdit(ByVal bDateEdit As Object, ByVal propertyName As String)
+        Naviaz(TryCast(bDateEdit, Control), "EditValue", propertyName)
     End Sub
 
     ''' <summary>A lookup over a view (or any list); a member ending in "!" holds the chosen row itself.</summary>

@@ -387,8 +387,8 @@ Public Class _frmEditDetail
         Naviaz(bTextEdit, "EditValue", propertyName)
     End Sub
 
-    Public Sub BindXpoCheckEdit(ByVal ctrl As BaseEdit, ByVal vlastnost As String)
-        Naviaz(ctrl, "EditValue", vlastnost)
+    Public Sub BindXpoCheckEdit(ByVal bCheckEdit As BaseEdit, ByVal propertyName As String) ' s15 g003h: as BindXpoTextEdit
+        Naviaz(bCheckEdit, "EditValue", propertyName)
     End Sub
 
     Public Sub BindXpoColorEdit(ByVal ctrl As BaseEdit, ByVal vlastnost As String)
@@ -397,19 +397,19 @@ Public Class _frmEditDetail
 
     ''' <summary>Binds a lookup: its rows come from zdrojDat (a collection), its shown text from zobrazit; a member
     ''' ending in "!" holds the chosen row itself.</summary>
-    Public Sub BindXpoLookup(ByVal ctrl As LookUpEditBase, ByVal zobrazit As String, ByVal zdrojDat As Object, ByVal vlastnost As String, ByVal ParamArray stlpce As String())
-        If zdrojDat IsNot Nothing Then ctrl.Properties.DataSource = zdrojDat
-        ctrl.Properties.DisplayMember = zobrazit
+    Public Sub BindXpoLookup(ByVal BLookUpEditBase As LookUpEditBase, ByVal PropertyToolTip As String, ByVal xpCollection As Object, ByVal propertyName As String, ByVal ParamArray columnPosition As String()) ' s15 g003h: the names 003 EditRZD2022 passes by
+        If xpCollection IsNot Nothing Then BLookUpEditBase.Properties.DataSource = xpCollection
+        BLookUpEditBase.Properties.DisplayMember = PropertyToolTip
         ' No member (the argument left out): an unbound lookup whose value is the chosen row itself.
-        ctrl.Properties.ValueMember = If(vlastnost Is Nothing OrElse vlastnost.EndsWith("!"), "", zobrazit)
-        If TypeOf ctrl.Properties Is DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit AndAlso stlpce IsNot Nothing Then
-            Dim p = CType(ctrl.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+        BLookUpEditBase.Properties.ValueMember = If(propertyName Is Nothing OrElse propertyName.EndsWith("!"), "", PropertyToolTip)
+        If TypeOf BLookUpEditBase.Properties Is DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit AndAlso columnPosition IsNot Nothing Then
+            Dim p = CType(BLookUpEditBase.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
             p.Columns.Clear()
-            For Each s In stlpce
+            For Each s In columnPosition
                 p.Columns.Add(New DevExpress.XtraEditors.Controls.LookUpColumnInfo(s))
             Next
         End If
-        If vlastnost IsNot Nothing Then Naviaz(ctrl, "EditValue", vlastnost)
+        If propertyName IsNot Nothing Then Naviaz(BLookUpEditBase, "EditValue", propertyName)
     End Sub
 
     Public Sub BindXpoToGridLookup(ByVal ctrl As LookUpEditBase, ByVal zobrazit As String, ByVal zdrojDat As Object, ByVal vlastnost As String, ByVal stlpce As String())

@@ -32,6 +32,9 @@ Public Enum enumTypImportovanehoCSV
     <Description("Individuálny import (csv)")> Csv_subor = 30
     <Description("Import stravného (csv)")> Stravne_CSV = 80
     <Description("Import prémie v percentách - M012 (csv)")> Premie_CSV = 81
+    <System.ComponentModel.Browsable(False)> VysluchyPlatnychOliatnikovAutomaticky = 82 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> VysluchyPlatnychOliatnikov = 83
+    <System.ComponentModel.Browsable(False)> KongresProgramPestovania = 84
 End Enum
 
 ''' <summary>
@@ -168,6 +171,9 @@ Public Enum enumZnakPoistenia
     RD = 4
     VS = 5
     SZ = 6
+    <System.ComponentModel.Browsable(False)> Nezamestnany = 7 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> DohodaOSprac = 8
+    <System.ComponentModel.Browsable(False)> C = 9
 End Enum
 
 
@@ -212,6 +218,24 @@ Public Enum enumZdravotnyStav
     <System.ComponentModel.Browsable(False)> CiastocnyInvaliditaTZP = 106
     <System.ComponentModel.Browsable(False)> TelesneZdrHendikepovanaOsoba = 107
     <System.ComponentModel.Browsable(False)> StarobnyInvalidnyDochodca = 108
+    <System.ComponentModel.Browsable(False)> z1_vyplaca_invalidka_bez_III = 109 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> z2_vyplaca_invalidku_3 = 110
+    <System.ComponentModel.Browsable(False)> z3_nevyplaca_invalidku_1 = 111
+    <System.ComponentModel.Browsable(False)> z4_nevyplaca_invalidku_2 = 112
+    <System.ComponentModel.Browsable(False)> z5_nevyplaca_invalidku_3 = 113
+    <System.ComponentModel.Browsable(False)> z7_ina_osobitna_situacia = 114
+    <System.ComponentModel.Browsable(False)> RocneSocPoist = 115
+    <System.ComponentModel.Browsable(False)> DobrýZdravotnýStav = Dobrý_zdravotný_stav
+    <System.ComponentModel.Browsable(False)> InvalidnýDôchodcaOd40Do70Percent = 116
+    <System.ComponentModel.Browsable(False)> InvalidnýDôchodcaNadNov70 = 117
+    <System.ComponentModel.Browsable(False)> StarobnýDôchodca = Starobný_dôchodca
+    <System.ComponentModel.Browsable(False)> PredčasnýStarobnýDôchodca = Predčasný_starobný_dôchodca
+    <System.ComponentModel.Browsable(False)> StarobnýDôchodcazozachovanouínvaliditou = Starobný_dôchodca_zo_zachovanou_invaliditou
+    <System.ComponentModel.Browsable(False)> InvalidnyDoc70dovrsilDochVek = 118
+    <System.ComponentModel.Browsable(False)> Dôchodca = 119
+    <System.ComponentModel.Browsable(False)> PoberatelVysluhovejDochodok = 120
+    <System.ComponentModel.Browsable(False)> ZdrZnizenyOdvod = 121
+    <System.ComponentModel.Browsable(False)> dif = 122
 End Enum
 
 ''' <summary>
@@ -239,6 +263,25 @@ Public Enum enumTypRLFO
     <Description("Zmena")> Zmena = 3
     <Description("Odhláška")> Odhláška = 4
     <Description("Zrušenie prihlásenia")> Zrušenie_prihlásenia = 5
+    <System.ComponentModel.Browsable(False)> PrerusovieKetr = 6 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Samostatný = 7
+    <System.ComponentModel.Browsable(False)> Vyslaný = 8
+    <System.ComponentModel.Browsable(False)> Hromadna = 9
+    <System.ComponentModel.Browsable(False)> Prihlaska = Prihláška
+    <System.ComponentModel.Browsable(False)> Prerusenie = Prerušenie
+    <System.ComponentModel.Browsable(False)> Odhlaska = Odhláška
+    <System.ComponentModel.Browsable(False)> ZruseniePrihlasenia = Zrušenie_prihlásenia
+    <System.ComponentModel.Browsable(False)> ZrusenePrihlasky = Zrušenie_prihlásenia
+    <System.ComponentModel.Browsable(False)> Prijate = Prihláška
+    <System.ComponentModel.Browsable(False)> Odoslane = Odhláška
+    <System.ComponentModel.Browsable(False)> Pouzite = Prerušenie
+    <System.ComponentModel.Browsable(False)> Zmene = Zmena
+    <System.ComponentModel.Browsable(False)> Zasielane = 10
+    <System.ComponentModel.Browsable(False)> eZamestnanieNove = Prihláška
+    <System.ComponentModel.Browsable(False)> eZmena = Zmena
+    <System.ComponentModel.Browsable(False)> ePrerusenie = Prerušenie
+    <System.ComponentModel.Browsable(False)> eOdhlasenie = Odhláška
+    <System.ComponentModel.Browsable(False)> eZrusenie = Zrušenie_prihlásenia
 End Enum
 
 ''' <summary>
@@ -266,6 +309,11 @@ Public Enum enumTypGenerovanejOdmeny
     <Description("Štrnásty plat")> StrnastyPlat = 10
 
     <Description("Odmeny - % zo mzdy")> OdmenyPercento = 20
+    <System.ComponentModel.Browsable(False)> UdajOpravy = 21 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Odmena = Odmeny
+    <System.ComponentModel.Browsable(False)> SkalaDosahovanychVynosov = 22
+    <System.ComponentModel.Browsable(False)> StrNastyPlatVianocny = 23
+    <System.ComponentModel.Browsable(False)> OdmenaPercento = OdmenyPercento
 End Enum
 
 Public Enum enumZCeny
@@ -301,6 +349,7 @@ End Enum
 Public Enum enumTypZrazky
     <Description("Povinné zrážky")> Povinné_zrážky = 0
     <Description("Nepovinné zrážky")> Nepovinné_zrážky = 1
+    <System.ComponentModel.Browsable(False)> Dohoda = 2 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
 End Enum
 
 ''' <summary>
@@ -400,6 +449,8 @@ Public Enum enumTypOsoby
     <Browsable(False)> Dieta = Dieťa
     <Description("Manžel/manželka")> Manžel_Manželka = 20
     <Description("Druh/družka")> Druh_Družka = 30
+    <System.ComponentModel.Browsable(False)> ManzelONo = 31 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Druh = 32
 End Enum
 
 ''' <summary>

@@ -47,6 +47,7 @@ Public Enum AkoZaokruhlitOdmeny
     Celé_číslo = 0
     Desatiny = 1
     Stotiny = 2
+    <System.ComponentModel.Browsable(False)> Hore = 3 ' 003 (s15 g003h) uPanelGridPamOdmenyObdobie: another version's rounding up (it adds 0.00499999 first)
 End Enum
 
 ''' <summary>

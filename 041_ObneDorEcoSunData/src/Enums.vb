@@ -351,6 +351,13 @@ Public Enum EnumPracovnyPomerPodlaZakona
     <System.ComponentModel.Description("Podľa zakona 312")> Podľa_zakona_312 = 10
     <System.ComponentModel.Description("Podľa zakona 553")> Podľa_zakona_553 = 20
     <System.ComponentModel.Description("Podľa zákonníka práce")> Podľa_zákonníka_práce = 30
+    <System.ComponentModel.Browsable(False)> StZ_346_1990_Zb = 31 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Vojensky_zakonnik_prace = 32
+    <System.ComponentModel.Browsable(False)> Zakonnik_prace_Aliancia_pre_rozvoj_Slovenska = 33
+    <System.ComponentModel.Browsable(False)> PracovnyPomer = 34
+    <System.ComponentModel.Browsable(False)> PracovnaDohoda = 35
+    <System.ComponentModel.Browsable(False)> DohodaOPracovnejCinnosti = 36
+    <System.ComponentModel.Browsable(False)> DohodaOBrigadnickejPracovnejCinnosti = 37
 End Enum
 
 Public Enum EnumDruhZdvihaciehoZariadeniaUtz
@@ -373,11 +380,35 @@ Public Enum EnumPracovnyPomerTyp
     <System.ComponentModel.Browsable(False)> TVC3 = 7
     <System.ComponentModel.Browsable(False)> TPP = 8
     <System.ComponentModel.Browsable(False)> Pomocny = 9 ' 003 EditPracovnyPomer2: the type it forces for employment kind 009
+    <System.ComponentModel.Browsable(False)> Zamestnanec = 10 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Konatel = 11
+    <System.ComponentModel.Browsable(False)> Clen = 12
+    <System.ComponentModel.Browsable(False)> Ostatni = 13
+    <System.ComponentModel.Browsable(False)> DohodaNajme = 14
+    <System.ComponentModel.Browsable(False)> PracovnyPomer = Pracovný_pomer
+    <System.ComponentModel.Browsable(False)> DohodaOdovzdaniPrace = 15
+    <System.ComponentModel.Browsable(False)> DohodaVykonuPrace = 16
+    <System.ComponentModel.Browsable(False)> POBy = 17
+    <System.ComponentModel.Browsable(False)> POSPP = 18
+    <System.ComponentModel.Browsable(False)> DPC = 19
+    <System.ComponentModel.Browsable(False)> DOPPVV = 20
+    <System.ComponentModel.Browsable(False)> DPP = 21
+    <System.ComponentModel.Browsable(False)> HlavnyPracovnyPomer = 22
+    <System.ComponentModel.Browsable(False)> Dohoda = 23
+    <System.ComponentModel.Browsable(False)> PP = Pracovný_pomer
+    <System.ComponentModel.Browsable(False)> VZ = 24
+    <System.ComponentModel.Browsable(False)> PP_nadcas_SVOP = 25
+    <System.ComponentModel.Browsable(False)> StatnozamestnaneckyPomer = Štátnozamestnanecký_pomer
+    <System.ComponentModel.Browsable(False)> Osobny = 26
+    <System.ComponentModel.Browsable(False)> Brigadnik = 27
 End Enum
 
 Public Enum EnumPracovnyPomerNaDobu
     Určitú = 1
     Neurčitú = 2
+    <System.ComponentModel.Browsable(False)> na_dobu_urcitu = Určitú ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> NaDobuNeurcitu = Neurčitú
+    <System.ComponentModel.Browsable(False)> NaDobuUrcitu = Určitú
 End Enum
 
 Public Enum EnumPalivo
@@ -411,6 +442,13 @@ Public Enum EnumPravnySubjekt
     ' s13g021d: 021 WebObchodVFP's partner code "O" (a foreign partner)
     <ComponentModel.Browsable(False)> Zahranicny_partner = 7
     <System.ComponentModel.Browsable(False)> _Nik = 8 ' 003 uPanelGridAdresaPam: another version's "no legal subject" of an organization not filled in
+    <System.ComponentModel.Browsable(False)> FO = Fyzický ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> NezisknyPodnikatel = 101
+    <System.ComponentModel.Browsable(False)> NeziskovaOrganizacia = 102
+    <System.ComponentModel.Browsable(False)> FO_Zivnostnik = 103
+    <System.ComponentModel.Browsable(False)> FyzOsoba = Fyzický
+    <System.ComponentModel.Browsable(False)> Fyzická_osoba = Fyzický
+    <System.ComponentModel.Browsable(False)> FyzickaOsoba = Fyzický
 End Enum
 
 Public Enum EnumTestovanieSpecifikaciaDodavatela

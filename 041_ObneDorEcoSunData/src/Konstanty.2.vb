@@ -911,6 +911,7 @@ Public Enum eTypCisla
     ICQ
     <ObneDor.Fw.Data.DescriptionEn("Other")>
     Ine
+    <System.ComponentModel.Browsable(False)> Telefon = Telefón ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
 End Enum
 
 ''' <summary>

@@ -16,4 +16,5 @@ Public Enum eSposobImportu
     Pridaj = 3
     <Browsable(False)> <Description("Nájsť počítadlo podľa ID")>
     NajdiPocitadloID = 4
+    <System.ComponentModel.Browsable(False)> AktualizujPripoj = 5 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
 End Enum

@@ -32,4 +32,14 @@ Public Enum enumDlzkaMaterskej
     Otec_viac_deti_druha_cast = 33
     <Description("Viac detí (35)")>
     Otec_viac_deti = 35
+    <System.ComponentModel.Browsable(False)> Materske_278 = 44 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Materske_203 = 45
+    <System.ComponentModel.Browsable(False)> Materske_196 = 46
+    <System.ComponentModel.Browsable(False)> Materske_210 = 47
+    <System.ComponentModel.Browsable(False)> Materske_14 = 48
+    <System.ComponentModel.Browsable(False)> Materske_196_ = 49
+    <System.ComponentModel.Browsable(False)> Materske_258 = 50
+    <System.ComponentModel.Browsable(False)> MaterskeHosp_246 = 51
+    <System.ComponentModel.Browsable(False)> MaterskeNaPrac_158 = 52
+    <System.ComponentModel.Browsable(False)> OCR_8hod = 53
 End Enum

@@ -39,4 +39,11 @@ Public Enum enumDochadzkovySystem
     ' another version's attendance system, named by 003 EditPracovnaFunkcia (it shows three skip options for it)
     <System.ComponentModel.Browsable(False)> DligerElektronicky = 100
 
+    <System.ComponentModel.Browsable(False)> Webde = 101 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> MSAccess = 102
+    <System.ComponentModel.Browsable(False)> AbacusTime = 103
+    <System.ComponentModel.Browsable(False)> AktivST = 104
+    <System.ComponentModel.Browsable(False)> ProMoDB = 105
+    <System.ComponentModel.Browsable(False)> Elcomp = 106
+    <System.ComponentModel.Browsable(False)> Cortex = 107
 End Enum

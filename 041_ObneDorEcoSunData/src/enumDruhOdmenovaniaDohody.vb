@@ -12,4 +12,8 @@ Public Enum enumDruhOdmenovaniaDohody
     <Description("Hodinovo odmeňovaný")>
     Hodinovo_odmeňovaný = 20
 
+    <System.ComponentModel.Browsable(False)> Mesacne = 21 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Hodinovo = 22
+    <System.ComponentModel.Browsable(False)> Sadzba5xN = 23
+    <System.ComponentModel.Browsable(False)> Sadzba5 = 24
 End Enum

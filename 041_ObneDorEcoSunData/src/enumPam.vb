@@ -33,6 +33,29 @@ Public Enum enumDruhPracovnehoPomeru
     <System.ComponentModel.Browsable(False)> DOH2 = 206
     <System.ComponentModel.Browsable(False)> _80_NemocOsetSVPCud = 207
     <System.ComponentModel.Browsable(False)> RodicFingujuciakomZamestnavatel = 208
+    <System.ComponentModel.Browsable(False)> DOHZIV = 209 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> BOHZIV = 210
+    <System.ComponentModel.Browsable(False)> vedlajsi_pomer = 211
+    <System.ComponentModel.Browsable(False)> VOILP = 212
+    <System.ComponentModel.Browsable(False)> DPP = 213
+    <System.ComponentModel.Browsable(False)> hlavny_pomer = 214
+    <System.ComponentModel.Browsable(False)> DOBPS = 215
+    <System.ComponentModel.Browsable(False)> MesacnePraceVykonavane = 216
+    <System.ComponentModel.Browsable(False)> HodinovePraceVykonavane = 217
+    <System.ComponentModel.Browsable(False)> JednicovePraceVykonavane = 218
+    <System.ComponentModel.Browsable(False)> DohodaOVykonaniPrace = Dohoda_o_vykonaní_práce
+    <System.ComponentModel.Browsable(False)> DohodaOPracovnejCinnosti = Dohoda_o_pracovnej_činnosti
+    <System.ComponentModel.Browsable(False)> DohodaOBrigadnickejCinnosti = 219
+    <System.ComponentModel.Browsable(False)> OdbornyVycvik = Odborný_výcvik
+    <System.ComponentModel.Browsable(False)> VykonSeznonnejPrace = 220
+    <System.ComponentModel.Browsable(False)> HlavnyPracovnyPomer5 = 221
+    <System.ComponentModel.Browsable(False)> HlavnyPracovnyPomer5xN = 222
+    <System.ComponentModel.Browsable(False)> PracovnaZmluva5xN = 223
+    <System.ComponentModel.Browsable(False)> DohodaOVykonePrace = 224
+    <System.ComponentModel.Browsable(False)> Cinnost = 225
+    <System.ComponentModel.Browsable(False)> PracovnyPomerMedzinarodneOrganizacie = 226
+    <System.ComponentModel.Browsable(False)> Dohoda = 227
+    <System.ComponentModel.Browsable(False)> Hodinovy = 228
 End Enum
 
 Public Enum enumPoznamkaPrikazu
@@ -109,6 +132,12 @@ Public Enum enumSposobZadania
     <ComponentModel.Description("Generovanie prémie ELKOP"), ComponentModel.Browsable(False)> PriGenerovaniPremieELKOP = 130
     <ComponentModel.Description("Prémia dokopy ELKOP"), ComponentModel.Browsable(False)> PriPremieDokopaELKOP = 131
     <ComponentModel.Description("Rozvrh z ročného zúčtovania"), ComponentModel.Browsable(False)> RozvrhPlanudoPos = 132
+    <System.ComponentModel.Browsable(False)> Import = Csv_subor ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Neprevzate = 133
+    <System.ComponentModel.Browsable(False)> PLC = 134
+    <System.ComponentModel.Browsable(False)> GeneroveneOdVypoctuOdmien = 135
+    <System.ComponentModel.Browsable(False)> Import_Win_PAM = 136
+    <System.ComponentModel.Browsable(False)> Vysluchy_platnych_oliatnikov_Auto = 137
 End Enum
 ''' <summary>
 ''' Vypocet is 0, the value of an unset field. Precerpanie = 100 stands apart from 10 and 20.
@@ -172,6 +201,7 @@ Public Enum enumSkupinaMzdovejPolozky
     <ComponentModel.Description("Iba vypočítaná")> Iba_vypočítaná = 1000
     <ComponentModel.Description("Iba vypočítaná časová")> Iba_vypočítaná_časová = 1010
     <ComponentModel.Description("Odpracované hod. v zahraničí")> Odpracovane_v_zahranici = 1020
+    <System.ComponentModel.Browsable(False)> Premie = Prémia ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
 End Enum
 
 Public Enum enumOdchylkaNepritomnost
@@ -239,6 +269,8 @@ Public Enum enumKategoriaDDS
     <ComponentModel.Description("Kategória 2")> Kategória_2
     <ComponentModel.Description("Kategória 3")> Kategória_3
     <ComponentModel.Description("Kategória 4")> Kategória_4
+    <System.ComponentModel.Browsable(False)> DDS3 = 5 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> DDS4 = 6
 End Enum
 
 ''' <summary>
@@ -261,6 +293,7 @@ Public Enum enumKamPriemerPPU
     <ComponentModel.Description("Mesačne")> Mesačne
     <ComponentModel.Description("Štvrťročne")> Štvrťročne
     <ComponentModel.Browsable(False)> pre_PPU_odmeny = 3 ' 003 ViewPriemer: another version's mark of the items its quarter average sums
+    <System.ComponentModel.Browsable(False)> Zapocitava = 4 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
 End Enum
 
 
@@ -274,6 +307,15 @@ Public Enum enumDruhSmeny
     Poobedňajšia_smena
     Nočná_smena
     Denná_smena
+    <System.ComponentModel.Browsable(False)> Planovana = 4 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Neplanovana = 5
+    <System.ComponentModel.Browsable(False)> Schvalena_nepritomnost = 6
+    <System.ComponentModel.Browsable(False)> Sviatok = 7
+    <System.ComponentModel.Browsable(False)> Neurcene = 8
+    <System.ComponentModel.Browsable(False)> Ranna = Ranná_smena
+    <System.ComponentModel.Browsable(False)> Odpoludnajsia = Poobedňajšia_smena
+    <System.ComponentModel.Browsable(False)> Nocna = Nočná_smena
+    <System.ComponentModel.Browsable(False)> Denna = Denná_smena
 End Enum
 
 ''' <summary>
@@ -304,6 +346,8 @@ Public Enum enumPohlavie
     Muž = 1
     <ObneDor.Fw.Data.DescriptionEN("Woman")>
     Žena
+    <System.ComponentModel.Browsable(False)> Muz = Muž ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Zena = Žena
 End Enum
 
 
@@ -319,6 +363,9 @@ Public Enum enumSposobVypoctuZakladnejMzdovejZlozky
     <ComponentModel.Description("Percento z mesačnej mzdy")> Percento_Z_mesačnej_mzdy = 40
     <ComponentModel.Description("Základná mzdová položka")> Základná_mzdová_položka = 50
     <ComponentModel.Description("Oprava")> Oprava = 90
+    <System.ComponentModel.Browsable(False)> OdpracBezOvannSkut_Absol_NahradaIndOnemoc = 91 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Mzda_FixnaObjektovaMzda_Karencia = 92
+    <System.ComponentModel.Browsable(False)> Odmena_Nahrada_10K = 93
 End Enum
 
 ''' <summary>
@@ -343,6 +390,11 @@ Public Enum enumExpUctDavkyPAM
     <ComponentModel.Description("ODOO")>
     <ObneDor.Fw.Data.DescriptionEN("ODOO")>
     ODOO = 50
+    <System.ComponentModel.Browsable(False)> UctovaDavkaMSMD = 51 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> UctovaDavkaMSMDSumar = 52
+    <System.ComponentModel.Browsable(False)> UctovaDavkaMSMD_Format = 53
+    <System.ComponentModel.Browsable(False)> SAP_AGC = 54
+    <System.ComponentModel.Browsable(False)> POHODA_CSV = 55
 End Enum
 
 ''' <summary>
@@ -384,6 +436,7 @@ Public Enum enumIntervalFinPrispevokNaStravu
     <ObneDor.Fw.Data.DescriptionEN("Monthly")> Mesacne = 0
     <ComponentModel.Description("Štvrťročne")>
     <ObneDor.Fw.Data.DescriptionEN("Quarterly")> Stvrtrocne = 3
+    <System.ComponentModel.Browsable(False)> Stvrtrok = 4 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
 End Enum
 
 ''' <summary>
@@ -394,6 +447,13 @@ Public Enum enumSposobStravovania
     <ComponentModel.Description("Finančný príspevok")> Finančný_príspevok
     <ComponentModel.Description("Elektronická stravovacia karta")> Elektronická_stravovacia_karta
     <ComponentModel.Description("Vlastné stravovacie zariadenie ")> Vlastne_stravovacie_zariadenie
+    <System.ComponentModel.Browsable(False)> Zamestnavatel = 4 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Zivnostnici = 5
+    <System.ComponentModel.Browsable(False)> Nedefinovane = 6
+    <System.ComponentModel.Browsable(False)> ziadnaStrava = 7
+    <System.ComponentModel.Browsable(False)> PravidelnaStrava = 8
+    <System.ComponentModel.Browsable(False)> SpinenPV = 9
+    <System.ComponentModel.Browsable(False)> PVO = 10
 End Enum
 
 ''' <summary>
@@ -415,6 +475,8 @@ Public Enum enumGastroKartaDruh
     <ComponentModel.Description("Up Déjeuner")>
     <ObneDor.Fw.Data.DescriptionEN("Up Déjeuner")>
     Up_Dejeuner = 40
+    <System.ComponentModel.Browsable(False)> CallioKarta = 41 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> UpDejeuner = Up_Dejeuner
 End Enum
 
 
@@ -468,6 +530,14 @@ Public Enum enumKategoriaCinnostPam
     <ComponentModel.Description("72 - THP nevýrobná činnosť")> THP_nevýrobná_činnosť = 6
     <ComponentModel.Description("22 - THP zamestnanci")> THP_zamestnanci = 7
     <ComponentModel.Description("41 - Učni")> Učni = 8
+    <System.ComponentModel.Browsable(False)> Predseda_PS = 9 ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Clen_PS = 10
+    <System.ComponentModel.Browsable(False)> Clen_DR_PO = 11
+    <System.ComponentModel.Browsable(False)> Clen_PV = 12
+    <System.ComponentModel.Browsable(False)> Clen_MS = 13
+    <System.ComponentModel.Browsable(False)> Clen_PV_Duplicita = 14
+    <System.ComponentModel.Browsable(False)> Pravnik = 15
+    <System.ComponentModel.Browsable(False)> Archivar = 16
 End Enum
 
 ''' <summary>

@@ -59,16 +59,22 @@ Public Class tVykazSocPoistPrilNepravidelny
     ''' iMesiac and iRok under the names that criteria, NameOf and SetPropertyValue use.
     ''' </summary>
     <PersistentAlias("iMesiac")>
-    Public ReadOnly Property Mesiac As Integer
+    Public Property Mesiac As Integer
         Get
             Return iMesiac
         End Get
+        Set(value As Integer) ' s15 g003h: EditVykazSP sets the period of a new attachment
+            iMesiac = value
+        End Set
     End Property
     <PersistentAlias("iRok")>
-    Public ReadOnly Property Rok As Integer
+    Public Property Rok As Integer
         Get
             Return iRok
         End Get
+        Set(value As Integer) ' s15 g003h: EditVykazSP sets the period of a new attachment
+            iRok = value
+        End Set
     End Property
 
 

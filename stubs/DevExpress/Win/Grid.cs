@@ -118,7 +118,7 @@ namespace DevExpress.XtraGrid
     public partial class GridLevelNodeCollection : List<GridLevelNode> { public GridLevelNode Add(string relationName, BaseView template) { var n = new GridLevelNode { RelationName = relationName, LevelTemplate = template }; Add(n); return n; } public void AddRange(GridLevelNode[] n) => base.AddRange(n); }
     public partial class GridLevelTree : GridLevelNode { }
     public partial class ViewRepositoryCollection : List<BaseView> { public void AddRange(BaseView[] views) { foreach (var v in views) if (!Contains(v)) Add(v); } }
-    public partial class ControlNavigator : Control { public NavigatorButtons Buttons { get; } = new NavigatorButtons(); public XtraEditors.NavigatorButtonsTextLocation TextLocation { get; set; } }
+    public partial class ControlNavigator : XtraEditors.BaseControl { public NavigatorButtons Buttons { get; } = new NavigatorButtons(); public XtraEditors.NavigatorButtonsTextLocation TextLocation { get; set; } }
     public partial class NavigatorButtons { public bool CancelEditVisible { get; set; } }
     public enum NavigatorButtonsTextLocation2 { }
     public partial class GridControlNavigator : ControlNavigator { }

@@ -4,6 +4,6 @@ namespace DevExpress.XtraLayout
 {
     public partial class OptionsPrintItem
     {
-        public DevExpress.Utils.AppearanceObject AppearanceItemCaption { get; } = new DevExpress.Utils.AppearanceObject();
+        // s15 g003h: AppearanceItemCaption is now OptionsPrintBase's, which this class derives from
     }
 }

@@ -86,8 +86,8 @@ Public Class EditFinPrispStrava
 
         BindSearchLookUpEdit(Me.BSearchLookUpEditXnoPracPomer,
                              NameOf(tPamPracovnyPomer.CelyNazovPP),
-                             New XPCollectionSun(Me.EditObjectFPS.Session, GetType(tPamPracovnyPomer), CriteriaOperator.Parse($"{NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamPracovnyPomer.Parametre.PrispevokNaStravuSposob)}=?", enumSposobStravovania.Zivnostnici)),
-                             NameOf(EditObjectFPS.PracPomer) & "!", {NameOf(tPamPracovnyPomer.Cislo), $"{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tPamPracovnyPomer.Zamestnanec.Priezvisko)}", $"{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tPamPracovnyPomer.Zamestnanec.Meno)}"}, 0)
+                             New XPCollectionSun(Me.EditObjectFPS.Session, GetType(tPamPracovnyPomer), CriteriaOperator.Parse($"{NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamPracovnyPomerParametre.PrispevokNaStravuSposob)}=?", enumSposobStravovania.Zivnostnici)),
+                             NameOf(EditObjectFPS.PracPomer) & "!", {NameOf(tPamPracovnyPomer.Cislo), $"{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tPamKmen.Priezvisko)}", $"{NameOf(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tPamKmen.Meno)}"}, 0)
 
         BindXpoTextEdit(Me.BCalcEditPocetDni, NameOf(EditObjectFPS.PlanovanyPocetDni))
         BindXpoTextEdit(Me.BCalcEditPocetPrispevkovZaloha, NameOf(EditObjectFPS.PlanPocPrispevkov))
@@ -164,7 +164,7 @@ Public Class EditFinPrispStrava
     Private Sub EditFinPrispStrava_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' This replaces the list bound in InitProperties with contracts filtered by the mode
         ' passed to the form.
-        Me.BSearchLookUpEditXnoPracPomer.Properties.DataSource = New XPCollectionSun(EditObjectFPS.Session, GetType(tPamPracovnyPomer), CriteriaOperator.Parse($"{NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamPracovnyPomer.Parametre.PrispevokNaStravuSposob)}=?", SposobStravovania))
+        Me.BSearchLookUpEditXnoPracPomer.Properties.DataSource = New XPCollectionSun(EditObjectFPS.Session, GetType(tPamPracovnyPomer), CriteriaOperator.Parse($"{NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamPracovnyPomerParametre.PrispevokNaStravuSposob)}=?", SposobStravovania))
     End Sub
 End Class
 End Namespace

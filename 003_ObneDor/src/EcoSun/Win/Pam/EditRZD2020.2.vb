@@ -20,7 +20,7 @@ Partial Public Class EditRZD2020
             BindXpoLookup(BLookUpEditXpcPracPomer, "Cislo", _
                   new XPCollectionSun(EditUnitOfWork, getType(tPamPracovnyPomer), _
                   CriteriaOperator.Parse($"{nameof(tPamPracovnyPomer.Zamestnanec)}.{NameOf(tZamestnanec.Oid)}=?", ctype(EditObject, tPamRocneZD).Zamestnanec.Oid)), _
-                  $"{NameOf (tPamPracovnyPomer.VyrovnatDanNaPP)}!", NameOf(tPamPracovnyPomer.Cislo), NameOf(tPamPracovnyPomer.Zaciatok), NameOf(tPamPracovnyPomer.Koniec))
+                  $"{NameOf (tPamRocneZD.VyrovnatDanNaPP)}!", NameOf(tPamPracovnyPomer.Cislo), NameOf(tPamPracovnyPomer.Zaciatok), NameOf(tPamPracovnyPomer.Koniec))
         End If
 
 
@@ -33,7 +33,7 @@ Partial Public Class EditRZD2020
             Else
                 'vyhladaj uplne posledny prac. pomer kde DruhRLFO = ZEC a Koniec PP je Null
                 Dim tpp as tPamPracovnyPomer = CType(EditObject.Session.FindObject(GetType(tPamPracovnyPomer), 
-                          CriteriaOperator.Parse($"{NameOf (tPamPracovnyPomer.Zamestnanec)}.{NameOf(tZamestnanec.Oid)}=? And {NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tParamPamata.DruhRLFO)}.{NameOf(tDruhRLFO.TypZamestnancaSP)}=? And {nameof (tPamPracovnyPomer.Koniec)} IS NULL",
+                          CriteriaOperator.Parse($"{NameOf (tPamPracovnyPomer.Zamestnanec)}.{NameOf(tZamestnanec.Oid)}=? And {NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamPracovnyPomerParametre.DruhRLFO)}.{NameOf(tcisDruhRLFO.TypZamestnancaSP)}=? And {nameof (tPamPracovnyPomer.Koniec)} IS NULL",
                                             ctype(EditObject, tPamRocneZD).Zamestnanec.Oid, "ZEC")), tPamPracovnyPomer)
                 ' Fallback when no open ZEC contract exists: any contract without an end date. If
                 ' none is found either, the field stays Nothing.

@@ -43,7 +43,7 @@ Partial Public Class ExportToXMLPam
         ' ucet element is written.
         If nastavenia.PamUcetNaVykazy Is Nothing Then
             If organizacia.HlavnyUcet IsNot Nothing Then
-                DoplnUcetDoNastaveniaPAM(organizacia.HlavnyUcet.Oid, uow.AplikaciaData)
+                DatoveFunkciePAM.DoplnUcetDoNastaveniaPAM(organizacia.HlavnyUcet.Oid, uow.AplikaciaData)
                 nastavenia.Reload()
             End If
         End If
@@ -222,7 +222,7 @@ Partial Public Class ExportToXMLPam
         ' Without a given sort, attachments are ordered by the employee's RodneCislo, ascending. A
         ' given triedenie replaces the whole sort collection.
         If triedenie Is Nothing Then
-            DM.PrilohyVykazu.Sorting.Add(New SortProperty(String.Format("{0}.{1}", NameOf(tVykazSocialnaPoistovnaPriloha.Zamestnanec), NameOf(tVykazSocialnaPoistovnaPriloha.Zamestnanec.RodneCislo)), DevExpress.Xpo.DB.SortingDirection.Ascending))
+            DM.PrilohyVykazu.Sorting.Add(New SortProperty(String.Format("{0}.{1}", NameOf(tVykazSocialnaPoistovnaPriloha.Zamestnanec), NameOf(tPamKmen.RodneCislo)), DevExpress.Xpo.DB.SortingDirection.Ascending))
         Else
             DM.PrilohyVykazu.Sorting = triedenie
         End If
@@ -268,7 +268,7 @@ Partial Public Class ExportToXMLPam
         nastavenia = CType(uow.AplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalPam
         If nastavenia.PamUcetNaVykazy Is Nothing Then
             If organizacia.HlavnyUcet IsNot Nothing Then
-                DoplnUcetDoNastaveniaPAM(organizacia.HlavnyUcet.Oid, uow.AplikaciaData)
+                DatoveFunkciePAM.DoplnUcetDoNastaveniaPAM(organizacia.HlavnyUcet.Oid, uow.AplikaciaData)
                 nastavenia.Reload()
             End If
         End If
@@ -428,7 +428,7 @@ Partial Public Class ExportToXMLPam
         If triedenie Is Nothing Then
             ' The default order is by the employee's RodneCislo. A given triedenie replaces the
             ' sort collection.
-            DM.PrilohyVykazu.Sorting.Add(New SortProperty(String.Format("{0}.{1}", NameOf(tVykazSocialnaPoistovnaPriloha.Zamestnanec), NameOf(tVykazSocialnaPoistovnaPriloha.Zamestnanec.RodneCislo)), DevExpress.Xpo.DB.SortingDirection.Ascending))
+            DM.PrilohyVykazu.Sorting.Add(New SortProperty(String.Format("{0}.{1}", NameOf(tVykazSocialnaPoistovnaPriloha.Zamestnanec), NameOf(tPamKmen.RodneCislo)), DevExpress.Xpo.DB.SortingDirection.Ascending))
         Else
             DM.PrilohyVykazu.Sorting = triedenie
         End If

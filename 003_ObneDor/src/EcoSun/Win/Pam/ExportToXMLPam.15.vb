@@ -45,7 +45,7 @@ Namespace EcoSun.Win.Pam
 
             '-----------------------------------------------------------------------------
             ' Typ zamestnanca sa prebera z tPamPracovnyPomerParametre. Nie je ulozeny na vykaze.
-            Dim pamParam = DirectCast(uow.FindObject(GetType(tPamPracovnyPomerParametre), CriteriaOperator.Parse($"{NameOf(tPamPracovnyPomerParametre.Rodic)}.{NameOf(tPamPracovnyPomerParametre.Rodic.Oid)}=? And {NameOf(tPamPracovnyPomerParametre.Mesiac)}=? And {NameOf(tPamPracovnyPomerParametre.Rok)}=?", prilohaVykazu.PracovnyPomer.Oid, prilohaVykazu.MesiacSpatne, prilohaVykazu.RokSpatne)), tPamPracovnyPomerParametre)
+            Dim pamParam = DirectCast(uow.FindObject(GetType(tPamPracovnyPomerParametre), CriteriaOperator.Parse($"{NameOf(tPamPracovnyPomerParametre.Rodic)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamPracovnyPomerParametre.Mesiac)}=? And {NameOf(tPamPracovnyPomerParametre.Rok)}=?", prilohaVykazu.PracovnyPomer.Oid, prilohaVykazu.MesiacSpatne, prilohaVykazu.RokSpatne)), tPamPracovnyPomerParametre)
             ' Parameters are looked up for the retroactive month and year. When no row exists for
             ' that month, the employment's current Parametre supplies the type instead. When a row
             ' exists but has no DruhRLFO, no typZec is written at all and there is no fallback.
@@ -226,7 +226,7 @@ Namespace EcoSun.Win.Pam
 
             '-----------------------------------------------------------------------------
             ' Typ zamestnanca sa prebera z tPamPracovnyPomerParametre. Nie je ulozeny na vykaze.
-            Dim pamParam = DirectCast(uow.FindObject(GetType(tPamPracovnyPomerParametre), CriteriaOperator.Parse($"{NameOf(tPamPracovnyPomerParametre.Rodic)}.{NameOf(tPamPracovnyPomerParametre.Rodic.Oid)}=? And {NameOf(tPamPracovnyPomerParametre.Mesiac)}=? And {NameOf(tPamPracovnyPomerParametre.Rok)}=?", prilohaVykazu.PracovnyPomer.Oid, prilohaVykazu.MesiacSpatne, prilohaVykazu.RokSpatne)), tPamPracovnyPomerParametre)
+            Dim pamParam = DirectCast(uow.FindObject(GetType(tPamPracovnyPomerParametre), CriteriaOperator.Parse($"{NameOf(tPamPracovnyPomerParametre.Rodic)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamPracovnyPomerParametre.Mesiac)}=? And {NameOf(tPamPracovnyPomerParametre.Rok)}=?", prilohaVykazu.PracovnyPomer.Oid, prilohaVykazu.MesiacSpatne, prilohaVykazu.RokSpatne)), tPamPracovnyPomerParametre)
             ' If no parameter row exists for the retroactive month, the current Parametre supply
             ' the type. A row without DruhRLFO writes no typZec.
             If pamParam IsNot Nothing Then

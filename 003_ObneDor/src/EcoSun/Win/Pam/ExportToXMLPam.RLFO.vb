@@ -17,32 +17,32 @@ Partial Public Class ExportToXMLPam
         Dim kodChyby As Integer = 0
         If Not String.IsNullOrEmpty(in_Adresa.Ulica) Then
             lAdresa.Items = New String() {in_Adresa.Ulica}
-            lAdresa.ItemsElementName = New ItemsChoiceType() {ItemsChoiceType.ulica}
+            lAdresa.ItemsElementName = New rlfo2026.ItemsChoiceType() {rlfo2026.ItemsChoiceType.ulica}
             ' Items and ItemsElementName are parallel: each value must be added together with its
             ' element name, and the order of adding is the element order in the XML (street part,
             ' city, postal code, country).
             If Not String.IsNullOrEmpty(in_Adresa.Supisne) AndAlso Not String.IsNullOrEmpty(in_Adresa.Orientacne) Then
                 lAdresa.Items.Add(in_Adresa.Supisne)
-                lAdresa.ItemsElementName.Add(ItemsChoiceType.supCislo)
+                lAdresa.ItemsElementName.Add(rlfo2026.ItemsChoiceType.supCislo)
                 lAdresa.Items.Add(in_Adresa.Orientacne)
-                lAdresa.ItemsElementName.Add(ItemsChoiceType.oCislo)
+                lAdresa.ItemsElementName.Add(rlfo2026.ItemsChoiceType.oCislo)
             ElseIf Not String.IsNullOrEmpty(in_Adresa.Supisne) AndAlso String.IsNullOrEmpty(in_Adresa.Orientacne) Then
                 lAdresa.Items.Add(in_Adresa.Supisne)
-                lAdresa.ItemsElementName.Add(ItemsChoiceType.oCislo)
+                lAdresa.ItemsElementName.Add(rlfo2026.ItemsChoiceType.oCislo)
                 kodChyby += 104
             ElseIf String.IsNullOrEmpty(in_Adresa.Supisne) AndAlso Not String.IsNullOrEmpty(in_Adresa.Orientacne) Then
                 lAdresa.Items.Add(in_Adresa.Orientacne)
-                lAdresa.ItemsElementName.Add(ItemsChoiceType.oCislo)
+                lAdresa.ItemsElementName.Add(rlfo2026.ItemsChoiceType.oCislo)
             Else
                 ' Street without any house number produces 6, which sets in_Vratit to 8 below.
                 kodChyby += 6
             End If
         ElseIf Not String.IsNullOrEmpty(in_Adresa.Supisne) Then
             lAdresa.Items = New String() {in_Adresa.Supisne}
-            lAdresa.ItemsElementName = New ItemsChoiceType() {ItemsChoiceType.supCislo}
+            lAdresa.ItemsElementName = New rlfo2026.ItemsChoiceType() {rlfo2026.ItemsChoiceType.supCislo}
         ElseIf Not String.IsNullOrEmpty(in_Adresa.Orientacne) Then
             lAdresa.Items = New String() {in_Adresa.Orientacne}
-            lAdresa.ItemsElementName = New ItemsChoiceType() {ItemsChoiceType.supCislo}
+            lAdresa.ItemsElementName = New rlfo2026.ItemsChoiceType() {rlfo2026.ItemsChoiceType.supCislo}
         Else
             ' No street and no numbers produces 7.
             kodChyby += 7
@@ -73,7 +73,7 @@ Partial Public Class ExportToXMLPam
         End If
         If Not String.IsNullOrEmpty(in_Adresa.Mesto) AndAlso lAdresa.Items Is Nothing Then
             lAdresa.Items = New String() {in_Adresa.Mesto}
-            lAdresa.ItemsElementName = New ItemsChoiceType() {rlfo2026.ItemsChoiceType.obec}
+            lAdresa.ItemsElementName = New rlfo2026.ItemsChoiceType() {rlfo2026.ItemsChoiceType.obec}
         ElseIf Not String.IsNullOrEmpty(in_Adresa.Mesto) AndAlso lAdresa.Items IsNot Nothing Then
             lAdresa.Items.Add(in_Adresa.Mesto)
             lAdresa.ItemsElementName.Add(rlfo2026.ItemsChoiceType.obec)
@@ -85,10 +85,10 @@ Partial Public Class ExportToXMLPam
         If Not String.IsNullOrEmpty(in_Adresa.PSC) AndAlso lAdresa.Items Is Nothing Then
             ' Spaces are removed, so "811 01" is written as "81101".
             lAdresa.Items = New String() {in_Adresa.PSC.Replace(" ", "")}
-            lAdresa.ItemsElementName = New ItemsChoiceType() {ItemsChoiceType.psc}
+            lAdresa.ItemsElementName = New rlfo2026.ItemsChoiceType() {rlfo2026.ItemsChoiceType.psc}
         ElseIf Not String.IsNullOrEmpty(in_Adresa.PSC) AndAlso lAdresa.Items IsNot Nothing Then
             lAdresa.Items.Add(in_Adresa.PSC.Replace(" ", ""))
-            lAdresa.ItemsElementName.Add(ItemsChoiceType.psc)
+            lAdresa.ItemsElementName.Add(rlfo2026.ItemsChoiceType.psc)
         Else
             in_infoList.PridajRiadok(String.Format("{0} - nevyplnené PSČ adresy.", in_Zamestnanec), "Skontrolujte a doplňte údaje.", ObneDor.Fw.Base.EnumObrazok.Chyba)
             in_Vratit = 8
@@ -97,10 +97,10 @@ Partial Public Class ExportToXMLPam
         If in_Adresa.Stat IsNot Nothing AndAlso lAdresa.Items Is Nothing Then
             ' The country is written as its two-letter code from Skratka2.
             lAdresa.Items = New String() {in_Adresa.Stat.Skratka2}
-            lAdresa.ItemsElementName = New ItemsChoiceType() {ItemsChoiceType.stat}
+            lAdresa.ItemsElementName = New rlfo2026.ItemsChoiceType() {rlfo2026.ItemsChoiceType.stat}
         ElseIf in_Adresa.Stat IsNot Nothing AndAlso lAdresa.Items IsNot Nothing Then
             lAdresa.Items.Add(in_Adresa.Stat.Skratka2)
-            lAdresa.ItemsElementName.Add(ItemsChoiceType.stat)
+            lAdresa.ItemsElementName.Add(rlfo2026.ItemsChoiceType.stat)
         Else
             in_infoList.PridajRiadok(String.Format("{0} - nevyplnený štát adresy.", in_Zamestnanec), "Skontrolujte a doplňte údaje.", ObneDor.Fw.Base.EnumObrazok.Chyba)
             in_Vratit = 8

@@ -48,7 +48,7 @@ Partial Public Class ExportToXMLPam
 
         Dim zamestnanci As tOsoba
         ' The report is looked up by the current month, the current year and the chosen insurer.
-        Dim vkzNepra As tVykazSocialnaPoistovnaNepravidelny = uow.FindObject(Of tVykazSocialnaPoistovnaNepravidelny)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=? And {2}.{3}=?", NameOf(tVykazSocialnaPoistovnaNepravidelny.Mesiac), NameOf(tVykazSocialnaPoistovnaNepravidelny.Rok), NameOf(tVykazSocialnaPoistovnaNepravidelny.SocPoistovna), NameOf(tVykazSocialnaPoistovnaNepravidelny.SocPoistovna.Oid)), lAktualnyMesiac, lAktualnyRok, zsp.Oid))
+        Dim vkzNepra As tVykazSocialnaPoistovnaNepravidelny = uow.FindObject(Of tVykazSocialnaPoistovnaNepravidelny)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=? And {2}.{3}=?", NameOf(tVykazSocialnaPoistovnaNepravidelny.Mesiac), NameOf(tVykazSocialnaPoistovnaNepravidelny.Rok), NameOf(tVykazSocialnaPoistovnaNepravidelny.SocPoistovna), NameOf(tSocPoistovna.Oid)), lAktualnyMesiac, lAktualnyRok, zsp.Oid))
 
         ' A report with no attachment rows produces no output at all from this method.
         If vkzNepra.PrilohyVykazu.Count = 0 Then
@@ -65,7 +65,7 @@ Partial Public Class ExportToXMLPam
             ' When the settings have no report account but the organization has a main account,
             ' the main account is copied into the settings. Reload is needed so that
             ' PamUcetNaVykazy, read when the ucet element is written, sees the copied account.
-            DoplnUcetDoNastaveniaPAM(lVlastnaOrganizacia.HlavnyUcet.Oid, uow.AplikaciaData)
+            DatoveFunkciePAM.DoplnUcetDoNastaveniaPAM(lVlastnaOrganizacia.HlavnyUcet.Oid, uow.AplikaciaData)
             lNastaveniaPamGlobal.Reload()
         End If
 
@@ -285,7 +285,7 @@ Partial Public Class ExportToXMLPam
 
 
         Dim zamestnanci As tOsoba
-        Dim vkzNepra As tVykazSocialnaPoistovnaNepravidelny = uow.FindObject(Of tVykazSocialnaPoistovnaNepravidelny)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=? And {2}.{3}=?", NameOf(tVykazSocialnaPoistovnaNepravidelny.Mesiac), NameOf(tVykazSocialnaPoistovnaNepravidelny.Rok), NameOf(tVykazSocialnaPoistovnaNepravidelny.SocPoistovna), NameOf(tVykazSocialnaPoistovnaNepravidelny.SocPoistovna.Oid)), lAktualnyMesiac, lAktualnyRok, zsp.Oid))
+        Dim vkzNepra As tVykazSocialnaPoistovnaNepravidelny = uow.FindObject(Of tVykazSocialnaPoistovnaNepravidelny)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=? And {2}.{3}=?", NameOf(tVykazSocialnaPoistovnaNepravidelny.Mesiac), NameOf(tVykazSocialnaPoistovnaNepravidelny.Rok), NameOf(tVykazSocialnaPoistovnaNepravidelny.SocPoistovna), NameOf(tSocPoistovna.Oid)), lAktualnyMesiac, lAktualnyRok, zsp.Oid))
 
         If vkzNepra.PrilohyVykazu.Count = 0 Then
             Exit Sub
@@ -300,7 +300,7 @@ Partial Public Class ExportToXMLPam
         If lNastaveniaPamGlobal.PamUcetNaVykazy Is Nothing AndAlso lVlastnaOrganizacia.HlavnyUcet IsNot Nothing Then
             ' Copies the main account into the settings when they have none; Reload makes the
             ' copied account visible to the ucet block below.
-            DoplnUcetDoNastaveniaPAM(lVlastnaOrganizacia.HlavnyUcet.Oid, uow.AplikaciaData)
+            DatoveFunkciePAM.DoplnUcetDoNastaveniaPAM(lVlastnaOrganizacia.HlavnyUcet.Oid, uow.AplikaciaData)
             lNastaveniaPamGlobal.Reload()
         End If
 

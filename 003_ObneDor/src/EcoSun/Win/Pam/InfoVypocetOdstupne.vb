@@ -64,7 +64,7 @@ Public Class InfoVypocetOdstupne
     Private Function DajPriemerNaNahrady(lPracovnyPomer As tPamPracovnyPomer) As Decimal
 
         ' Priemer z tabulky priemerov na nahradu za aktualny kvartal
-        Dim lKvartal As Integer = DajKvartal(AplikaciaData.ROT.Obdobie)
+        Dim lKvartal As Integer = DatoveFunkciePAM.DajKvartal(AplikaciaData.ROT.Obdobie)
         ' Sum of the stored averages for this employment in the current year and quarter, counting
         ' only rows with KvartalnaOdmenaCela = 0. A zero sum falls back to the current period's
         ' wage items.
@@ -158,7 +158,7 @@ Public Class InfoVypocetOdstupne
                     ' Periods 1 to 3 read from a unit of work opened for lRokVypocet; the other
                     ' periods reuse lUOW.
                     If lObdobie <= 3 Then
-                        lUOW_AP = VytvorUOWPodlaRoka(AplikaciaData, lRokVypocet, eAplikaciaTyp.EcoSunPam, "1")
+                        lUOW_AP = DatoveFunkcieEcosun.VytvorUOWPodlaRoka(AplikaciaData, lRokVypocet, eAplikaciaTyp.EcoSunPam, "1")
                     Else
                         lUOW_AP = lUOW
                     End If

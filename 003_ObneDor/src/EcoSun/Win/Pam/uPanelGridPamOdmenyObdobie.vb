@@ -100,7 +100,7 @@ Public Class uPanelGridPamOdmenyObdobie
                 ' An existing row for this contract and period is reused, so a rerun overwrites
                 ' amounts instead of adding duplicates. Rows of contracts that no longer qualify
                 ' are left unchanged.
-                lOdmenaPol = Uow.FindObject(GetType(Data.tPamOdmenyPolozky), CriteriaOperator.Parse($"{NameOf(Data.tPamOdmenyPolozky.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(Data.tPamOdmenyPolozky.ObdobiePreOdmeny)}.{NameOf(Data.tPamObdobiePreOdmeny.Oid)}=?", lNapocetPoloziek(i).PracovnyPomer.Oid, lAktualnyZaznam.Oid))
+                lOdmenaPol = Uow.FindObject(GetType(Data.tPamOdmenyPolozky), CriteriaOperator.Parse($"{NameOf(tPamOdmenyPolozky.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamOdmenyPolozky.ObdobiePreOdmeny)}.{NameOf(tPamObdobiePreOdmeny.Oid)}=?", lNapocetPoloziek(i).PracovnyPomer.Oid, lAktualnyZaznam.Oid))
 
                 If lOdmenaPol Is Nothing Then
                     lOdmenaPol = New Data.tPamOdmenyPolozky(Uow) With {.PracPomer = lNapocetPoloziek(i).PracovnyPomer, .UzGenerovanaOdch = False}
@@ -135,14 +135,14 @@ Public Class uPanelGridPamOdmenyObdobie
 
         ' Only contracts still running on 1 Nov of the application year, or open-ended, with
         ' employee type "ZEC".
-        Dim lPPSp As New XPCollectionSun(Of Data.tPamPracovnyPomer)(Uow, CriteriaOperator.Parse($"({NameOf(tPamPracovnyPomer.Koniec)}>=? Or IsNull({NameOf(tPamPracovnyPomer.Koniec)})) And {NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamParametre.DruhRLFO)}.{NameOf(tDefiniciaDruhRLFO.TypZamestnancaSP)}=?", New Date(Uow.AplikaciaData.ROT.AppRok.Rok.ToInteger, 11, 1), "ZEC"))
+        Dim lPPSp As New XPCollectionSun(Of Data.tPamPracovnyPomer)(Uow, CriteriaOperator.Parse($"({NameOf(tPamPracovnyPomer.Koniec)}>=? Or IsNull({NameOf(tPamPracovnyPomer.Koniec)})) And {NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamPracovnyPomerParametre.DruhRLFO)}.{NameOf(tcisDruhRLFO.TypZamestnancaSP)}=?", New Date(Uow.AplikaciaData.ROT.AppRok.Rok.ToInteger, 11, 1), "ZEC"))
 
 
         If lPPSp.Count > 0 Then
             For Each lPP As Data.tPamPracovnyPomer In lPPSp
                 ' Uses the Q4 average of the application year, from the record with
                 ' KvartalnaOdmena = 0. Without it, or with a zero average, there is no payment.
-                Dim lPriemerPpu = Uow.FindObject(Of Data.tPamPriemeryNaNahradu)(CriteriaOperator.Parse($"{NameOf(Data.tPamPriemeryNaNahradu.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamPriemeryNaNahradu.Rok)}=? And {NameOf(tPamPriemeryNaNahradu.Kvartal)}=? And {NameOf(tPamPriemeryNaNahradu.KvartalnaOdmena)}=?", lPP.Oid, Uow.AplikaciaData.ROT.AppRok.Rok, 4, 0))
+                Dim lPriemerPpu = Uow.FindObject(Of Data.tPamPriemeryNaNahradu)(CriteriaOperator.Parse($"{NameOf(tPamPriemeryNaNahradu.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamPriemeryNaNahradu.Rok)}=? And {NameOf(tPamPriemeryNaNahradu.Kvartal)}=? And {NameOf(tPamPriemeryNaNahradu.KvartalnaOdmena)}=?", lPP.Oid, Uow.AplikaciaData.ROT.AppRok.Rok, 4, 0))
                 If lPriemerPpu Is Nothing Then Continue For
                 If lPriemerPpu.Priemer = 0 Then Continue For
                 lKorekciaPocetOdpraMes = DateDiff(DateInterval.Month, lPP.Zaciatok, New Date(Uow.AplikaciaData.ROT.AppRok.Rok.ToInteger, 11, 30))
@@ -153,7 +153,7 @@ Public Class uPanelGridPamOdmenyObdobie
                 lMzdoveVypocetPol = Uow.FindObject(Of Data.tPamMzdyVypocetPolozky)(CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocetPolozky.PracovnyPomer)}=? And {NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka)}.{NameOf(tDefiniciaMzdovaPolozka.Kod)}=?", lPP.Oid, "M3_173"))
                 If lMzdoveVypocetPol Is Nothing Then Continue For
 
-                lOdmenaPol = Uow.FindObject(GetType(Data.tPamOdmenyPolozky), CriteriaOperator.Parse($"{NameOf(Data.tPamOdmenyPolozky.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(Data.tPamOdmenyPolozky.ObdobiePreOdmeny)}.{NameOf(Data.tPamObdobiePreOdmeny.Oid)}=?", lPP.Oid, lAktualnyZaznam.Oid))
+                lOdmenaPol = Uow.FindObject(GetType(Data.tPamOdmenyPolozky), CriteriaOperator.Parse($"{NameOf(tPamOdmenyPolozky.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamOdmenyPolozky.ObdobiePreOdmeny)}.{NameOf(tPamObdobiePreOdmeny.Oid)}=?", lPP.Oid, lAktualnyZaznam.Oid))
                 If lOdmenaPol Is Nothing Then
                     lOdmenaPol = New Data.tPamOdmenyPolozky(Uow) With {.PracPomer = lPP, .UzGenerovanaOdch = False}
                     lAktualnyZaznam.PolozkyOdmeny.Add(lOdmenaPol)
@@ -197,7 +197,7 @@ Public Class uPanelGridPamOdmenyObdobie
                 If lNapocetPoloziek(i).PracovnyPomer.Parametre.M1_090 = 0 Then Continue For
                 If lNapocetPoloziek(i).ZakladnaMzda = 0 Then Continue For
 
-                lOdmenaPol = Uow.FindObject(GetType(Data.tPamOdmenyPolozky), CriteriaOperator.Parse($"{NameOf(Data.tPamOdmenyPolozky.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(Data.tPamOdmenyPolozky.ObdobiePreOdmeny)}.{NameOf(Data.tPamObdobiePreOdmeny.Oid)}=?", lNapocetPoloziek(i).PracovnyPomer.Oid, lAktualnyZaznam.Oid))
+                lOdmenaPol = Uow.FindObject(GetType(Data.tPamOdmenyPolozky), CriteriaOperator.Parse($"{NameOf(tPamOdmenyPolozky.PracPomer)}.{NameOf(tPamPracovnyPomer.Oid)}=? And {NameOf(tPamOdmenyPolozky.ObdobiePreOdmeny)}.{NameOf(tPamObdobiePreOdmeny.Oid)}=?", lNapocetPoloziek(i).PracovnyPomer.Oid, lAktualnyZaznam.Oid))
                 If lOdmenaPol Is Nothing Then
                     lOdmenaPol = New Data.tPamOdmenyPolozky(Uow) With {.PracPomer = lNapocetPoloziek(i).PracovnyPomer, .UzGenerovanaOdch = False}
                     lAktualnyZaznam.PolozkyOdmeny.Add(lOdmenaPol)
@@ -254,7 +254,7 @@ Public Class uPanelGridPamOdmenyObdobie
 
             ' The key includes the entry method and the month, so a rerun updates the generated
             ' deviation. Deviations entered any other way are not touched.
-            lPamOdchylka = Uow.FindObject(Of Data.tPamOdchylky)(CriteriaOperator.Parse($"{NameOf(Data.tPamOdchylky.PracPomer)}=? And {NameOf(Data.tPamOdchylky.Odchylka)}=? And {NameOf(Data.tPamOdchylky.SposobZadania)}=? And {NameOf(Data.tPamOdchylky.Mesiac)}=?", lPolozka.PracPomer.Oid, lAktualnyZaznam.Odchylka.Oid, enumSposobZadania.GeneroveneOdVypoctuOdmien, lAktualnyZaznam.Mesiac))
+            lPamOdchylka = Uow.FindObject(Of Data.tPamOdchylky)(CriteriaOperator.Parse($"{NameOf(tPamOdchylky.PracPomer)}=? And {NameOf(tPamOdchylky.Odchylka)}=? And {NameOf(tPamOdchylky.SposobZadania)}=? And {NameOf(tPamOdchylky.Mesiac)}=?", lPolozka.PracPomer.Oid, lAktualnyZaznam.Odchylka.Oid, enumSposobZadania.GeneroveneOdVypoctuOdmien, lAktualnyZaznam.Mesiac))
             If lPamOdchylka Is Nothing Then lPamOdchylka = New Data.tPamOdchylky(Uow) With {.Mesiac = lAktualnyZaznam.Mesiac, .Rok = lAktualnyZaznam.Rok, .PracPomer = lPolozka.PracPomer, .SposobZadania = enumSposobZadania.GeneroveneOdVypoctuOdmien, .Odchylka = lAktualnyZaznam.Odchylka, .GenerovanaProgramom = True}
 
             ' The bonus amount goes into Hodnota1; Hodnota2 is copied from the period as it is.

@@ -8,7 +8,7 @@ Imports ObneDor.SelneRix.Data
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
-Imports ObneDor.SelneRix.Win.Pam.rlfo2026
+Imports ObneDor.EcoSun.Win.Pam.rlfo2026
 
 Namespace EcoSun.Win.Pam
 ''' <summary>

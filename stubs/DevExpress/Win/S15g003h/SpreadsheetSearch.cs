@@ -1,0 +1,35 @@
+// s15 g003h: what 003's ImportUdajovEcosun reads from a loaded workbook: the cells holding a given text
+// (Worksheet.Search(text), each with its RowIndex), and the size of the filled block around the selected cell
+// (ws.SelectedCell.CurrentRegion.RowCount). A loaded sheet has no selection: the selected cell is A1, and its
+// region is the sheet's used range.
+using System.Collections.Generic;
+
+namespace DevExpress.Spreadsheet
+{
+    public partial class Worksheet
+    {
+        public CellRange SelectedCell => new CellRange(this, 0, 0, 1, 1);
+
+        /// <summary>The cells of the used range whose text equals the searched text, row by row.</summary>
+        public IEnumerable<Cell> Search(string text)
+        {
+            var u = GetUsedRange();
+            var hit = new List<Cell>();
+            for (int r = u.TopRowIndex; r <= u.BottomRowIndex; r++)
+                for (int c = u.LeftColumnIndex; c <= u.RightColumnIndex; c++)
+                    if (string.Equals(ValueAt(r, c).ToString(), text)) hit.Add(new Cell(this, r, c));
+            return hit;
+        }
+    }
+
+    public partial class CellRange
+    {
+        public CellRange CurrentRegion => Worksheet.GetUsedRange();
+    }
+
+    public partial class Cell
+    {
+        public int RowIndex => TopRowIndex;
+        public int ColumnIndex => LeftColumnIndex;
+    }
+}
