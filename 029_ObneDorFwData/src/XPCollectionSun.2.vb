@@ -123,9 +123,9 @@ Public Class XPCollectionSun
     Public Sub New(ByVal session As DevExpress.Xpo.Session, ByVal objType As DevExpress.Xpo.Metadata.XPClassInfo)
         MyBase.New(session, objType)
     End Sub
-    Public Sub New(ByVal session As DevExpress.Xpo.Session, ByVal objType As Type, ByVal theCriteria As DevExpress.Data.Filtering.CriteriaOperator, ByVal ParamArray sortProperties() As DevExpress.Xpo.SortProperty)
-        MyBase.New(session, objType, theCriteria, sortProperties)
-        InitSecurityCriteria(theCriteria)
+    Public Sub New(ByVal session As DevExpress.Xpo.Session, ByVal objectType As Type, ByVal filterCriteria As DevExpress.Data.Filtering.CriteriaOperator, ByVal ParamArray sortProperties() As DevExpress.Xpo.SortProperty)
+        MyBase.New(session, objectType, filterCriteria, sortProperties)
+        InitSecurityCriteria(filterCriteria)
     End Sub
     Public Sub New(ByVal session As DevExpress.Xpo.Session, ByVal objType As DevExpress.Xpo.Metadata.XPClassInfo, ByVal theCriteria As DevExpress.Data.Filtering.CriteriaOperator, ByVal ParamArray sortProperties() As DevExpress.Xpo.SortProperty)
         MyBase.New(session, objType, theCriteria, sortProperties)

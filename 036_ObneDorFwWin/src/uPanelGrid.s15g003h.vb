@@ -11,3 +11,19 @@ Partial Public Class bLayoutControl
         Zakladny = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
     End Enum
 End Class
+
+Partial Public Class _frmEditDetail
+    ''' <summary>s15 g003h: BindXpoLookup with the columns passed as one named array (003 EditRZD2022 passes every
+    ''' argument by name, columnPosition:={...}, which a ParamArray cannot take); the same binding.</summary>
+    Public Sub BindXpoLookup(ByVal BLookUpEditBase As DevExpress.XtraEditors.LookUpEditBase, ByVal PropertyToolTip As String, ByVal xpCollection As ObneDor.Fw.Data.XPCollectionSun, ByVal propertyName As String, ByVal columnPosition As String())
+        BindXpoLookup(BLookUpEditBase, PropertyToolTip, CObj(xpCollection), propertyName, columnPosition)
+    End Sub
+End Class
+
+''' <summary>s15 g003h: the type 003's GridDefinicieZauctovania designer casts a panel's stored status-bar choice to
+''' (GridStatusBar = CType(resources.GetObject(...), bUnboundColumnProvider)): the stored choice, as Moznosti.</summary>
+Public Enum bUnboundColumnProvider
+    [Default] = Moznosti.Predvolene
+    Skryt = Moznosti.Skryt
+    Zobrazit = Moznosti.Zobrazit
+End Enum

@@ -16,3 +16,8 @@ namespace DevExpress.XtraLayout
     // s15 g003h: an item's print options are print options (003's EditVykazSP designer casts OptionsPrint to the base)
     public partial class OptionsPrintItem : OptionsPrintBase { }
 }
+namespace DevExpress.Utils
+{
+    // s15 g003h: EditRZD2025's designer sets it on a layout group's appearance; kept as set
+    public partial class AppearanceOptions { public bool UseRightToLeft { get; set; } }
+}

@@ -33,3 +33,12 @@ namespace DevExpress.Spreadsheet
         public int ColumnIndex => LeftColumnIndex;
     }
 }
+
+namespace DevExpress.Spreadsheet
+{
+    // s15 g003h: a column by its letter (uPanelGridPamUctovnaDavka fits ws.Columns("C") ... ("J") to their text)
+    public partial class ColumnCollection
+    {
+        public Column this[string name] => new Column(xl.Column(name).AsRange());
+    }
+}

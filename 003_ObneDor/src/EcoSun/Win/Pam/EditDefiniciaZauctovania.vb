@@ -64,8 +64,8 @@ Public Class EditDefiniciaZauctovania
             Me.BindXpoTextEdit(Me.BTextEditMD, tPamDefinicieZauctovania.ColumnNames.MD)
             Me.BindXpoTextEdit(Me.BTextEditDAL, tPamDefinicieZauctovania.ColumnNames.DAL)
         End If
-        If Me.EditMod.Equals(ObneDor.Fw.Win.EditMod.eNew) OrElse _
-           Me.EditMod.Equals(ObneDor.Fw.Win.EditMod.eCopy) Then
+        If Me.EditMod = ObneDor.Fw.Win.EditMod.eNew OrElse _
+           Me.EditMod = ObneDor.Fw.Win.EditMod.eCopy Then
             ' Only new and copied records get the next order number. It is the highest PoradCislo
             ' plus one: with an existing maximum of 7 the new record gets 8. When no record
             ' exists, Max yields Nothing, CInt turns that into 0, and the first record gets 1.

@@ -148,7 +148,7 @@ Public Class uPanelGridPamUctovnaDavka
             folder = FolderBrowser1.SelectedPath
         End If
         filename = System.IO.Path.Combine(folder, nazov)
-        wb.SaveDocument(filename, DocumentFormat.OpenXml)
+        wb.SaveDocument(filename, DevExpress.Spreadsheet.DocumentFormat.OpenXml)
         Dim openFileDialog1 As New OpenFileDialog
         openFileDialog1.InitialDirectory = folder
         openFileDialog1.Filter = My.Resources.SuboryPreXLS
