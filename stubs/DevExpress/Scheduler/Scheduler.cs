@@ -18,7 +18,7 @@ namespace DevExpress.XtraScheduler
     public enum SchedulerGroupType { None, Date, Resource }
     public enum UsedAppointmentType { None, Recurring, NonRecurring, All, Custom }
     public enum AppointmentType { Normal, Pattern, Occurrence, ChangedOccurrence, DeletedOccurrence }
-    public enum SchedulerMenuItemId { Custom, NewAppointment, NewAllDayEvent, NewRecurringAppointment, NewRecurringEvent, EditSeries, RestoreOccurrence, GotoToday, GotoDate, OtherSettings, CustomizeCurrentView, DeleteAppointment, OpenAppointment, PrintAppointment, LabelSubMenu, StatusSubMenu, SwitchViewMenu, RulerMenu, AppointmentMenu, DefaultMenu }
+    public enum SchedulerMenuItemId { Custom, NewAppointment, NewAllDayEvent, NewRecurringAppointment, NewRecurringEvent, EditSeries, RestoreOccurrence, GotoToday, GotoDate, OtherSettings, CustomizeCurrentView, DeleteAppointment, OpenAppointment, PrintAppointment, LabelSubMenu, StatusSubMenu, SwitchViewMenu, RulerMenu, AppointmentMenu, DefaultMenu, AppointmentCreateMenu, MoreCommands }
 
     public partial class TimeOfDayInterval
     {

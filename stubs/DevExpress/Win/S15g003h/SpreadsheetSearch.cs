@@ -41,4 +41,9 @@ namespace DevExpress.Spreadsheet
     {
         public Column this[string name] => new Column(xl.Column(name).AsRange());
     }
+    public partial class Column
+    {
+        /// <summary>Fits the column's width to its text.</summary>
+        public void AutoFit() => r.FirstColumn().WorksheetColumn().AdjustToContents();
+    }
 }
