@@ -232,6 +232,30 @@ Public Enum TypExcelImportu
     NezaradeneUTZ = 410
     ' No import type chosen (014 EditImportXLS2, ImportExcel.2; another version's name).
     Nedefinovany = 401
+    <System.ComponentModel.Browsable(False)> PamPriemerNaNahradu = XlsImportPriemeryNaNahrady ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> PamDefiniciaZauctovania = xlsImportPamDefiniciaZauctovania
+    <System.ComponentModel.Browsable(False)> NazovUctuZamestnanca = XlsImportNazovUctuZamestnanca
+    <System.ComponentModel.Browsable(False)> OchylkyPAM = XlsImportPAMOdchylky
+    <System.ComponentModel.Browsable(False)> OdmenyPAM = XlsImportPAMOdmeny
+    <System.ComponentModel.Browsable(False)> PremiePAM = XlsImportPAMPremie
+    <System.ComponentModel.Browsable(False)> StravnePAM = XlsImportPAMStravne
+    <System.ComponentModel.Browsable(False)> HodinyDni = XlsImportPAMHodinyDni
+    <System.ComponentModel.Browsable(False)> OdchylkyKod = XlsImportPAMOdchylkyKod
+    <System.ComponentModel.Browsable(False)> PAMOdvody = xlsImportPamOdvody
+    <System.ComponentModel.Browsable(False)> PAMZamestnanci = xlsImportZamestnanci
+    <System.ComponentModel.Browsable(False)> PAMPracovnyPomer = xlsImportPracovnePomery
+    <System.ComponentModel.Browsable(False)> PAMRodina = xlsImportRodinniPrislusnici
+    <System.ComponentModel.Browsable(False)> ZakladneMzdovePol = XlsImportPamZakladneMzdove
+    <System.ComponentModel.Browsable(False)> pamodchylky = XlsImportPAMOdchylky
+    <System.ComponentModel.Browsable(False)> pamodmeny = XlsImportPAMOdmeny
+    <System.ComponentModel.Browsable(False)> pampremie = XlsImportPAMPremie
+    <System.ComponentModel.Browsable(False)> pamstravne = XlsImportPAMStravne
+    <System.ComponentModel.Browsable(False)> PamHodinyDni = XlsImportPAMHodinyDni
+    <System.ComponentModel.Browsable(False)> PamOdchylkyKod = XlsImportPAMOdchylkyKod
+    <System.ComponentModel.Browsable(False)> ZamestnanciPam = xlsImportZamestnanci
+    <System.ComponentModel.Browsable(False)> PracovnyPomer = xlsImportPracovnePomery
+    <System.ComponentModel.Browsable(False)> RodinnyPrislusnik = xlsImportRodinniPrislusnici
+    <System.ComponentModel.Browsable(False)> PamZakladneMzdove = XlsImportPamZakladneMzdove
 End Enum
 
 #End Region
