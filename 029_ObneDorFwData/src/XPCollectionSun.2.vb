@@ -90,8 +90,8 @@ Public Class XPCollectionSun
 
 #Region "Nove konstruktory"
 
-    Public Sub New(ByVal lSession As DevExpress.Xpo.Session, ByVal lType As System.Type)
-        MyBase.New(lSession, lType)
+    Public Sub New(ByVal session As DevExpress.Xpo.Session, ByVal objectType As System.Type)
+        MyBase.New(session, objectType)
     End Sub
 #End Region
 
@@ -123,9 +123,9 @@ Public Class XPCollectionSun
     Public Sub New(ByVal session As DevExpress.Xpo.Session, ByVal objType As DevExpress.Xpo.Metadata.XPClassInfo)
         MyBase.New(session, objType)
     End Sub
-    Public Sub New(ByVal session As DevExpress.Xpo.Session, ByVal objType As Type, ByVal theCriteria As DevExpress.Data.Filtering.CriteriaOperator, ByVal ParamArray sortProperties() As DevExpress.Xpo.SortProperty)
-        MyBase.New(session, objType, theCriteria, sortProperties)
-        InitSecurityCriteria(theCriteria)
+    Public Sub New(ByVal session As DevExpress.Xpo.Session, ByVal objectType As Type, ByVal filterCriteria As DevExpress.Data.Filtering.CriteriaOperator, ByVal ParamArray sortProperties() As DevExpress.Xpo.SortProperty)
+        MyBase.New(session, objectType, filterCriteria, sortProperties)
+        InitSecurityCriteria(filterCriteria)
     End Sub
     Public Sub New(ByVal session As DevExpress.Xpo.Session, ByVal objType As DevExpress.Xpo.Metadata.XPClassInfo, ByVal theCriteria As DevExpress.Data.Filtering.CriteriaOperator, ByVal ParamArray sortProperties() As DevExpress.Xpo.SortProperty)
         MyBase.New(session, objType, theCriteria, sortProperties)
