@@ -182,6 +182,7 @@ Partial Public Class _frmEditDetail
                                  Optional ByVal lVlastnostEditora As String = "EditValue")
         SpolFun.BindXpoLookupView(lLookUpEdit, lDisplayMember, lView, lDataMember, lStlpce, Nothing, lSirkaPopup, lVyska, lVlastnostEditora)
         Naviaz(TryCast(lLookUpEdit, Control), If(String.IsNullOrEmpty(lVlastnostEditora), "EditValue", lVlastnostEditora), lDataMember)
+        If If(lDataMember, "").EndsWith("!") Then NaviazViewNaObjekt(lLookUpEdit, lDisplayMember, lView, lStlpce)
     End Sub
 
     ''' <summary>As BindXpoLookupView, the property holding the chosen row's Oid.</summary>
