@@ -106,26 +106,26 @@ Public Class ExportToXmlUctZav
         Select Case lDphVykaz.Definicia.TypVykazu
             ' PU and NU share the entrepreneur template and writer. NUUJ and NUMIK share the micro
             ' template.
-            Case ObneDor.EcoSun.Data.eUctZavTypDefinicie.PU
+            Case ObneDor.EcoSun.Data.eUctZavTypDefinicie.UctZavierka2014
                 lMenoXsd = "UctZavierka2014podnikatelska"
                 ' The same file names go in as both source and target parameters.
                 InicializujParametre("UctZavPod", tempUserDirectory, lMenoXsd & ".xml", lMenoXsd & ".xsd", lMenoXsd & ".xml", lMenoXsd & ".xsd", lAke, lNeprepisuj)
                 UctZavierkaVFPp(lAke)
-            Case ObneDor.EcoSun.Data.eUctZavTypDefinicie.NU
+            Case ObneDor.EcoSun.Data.eUctZavTypDefinicie.UctZavierkaVFPp
                 lMenoXsd = "UctZavierka2014podnikatelska"
                 InicializujParametre("UctZavPod", tempUserDirectory, lMenoXsd & ".xml", lMenoXsd & ".xsd", lMenoXsd & ".xml", lMenoXsd & ".xsd", lAke, lNeprepisuj)
                 UctZavierkaVFPp(lAke)
-            Case ObneDor.EcoSun.Data.eUctZavTypDefinicie.NUUJ
+            Case ObneDor.EcoSun.Data.eUctZavTypDefinicie.UctZavierka2014m
                 lMenoXsd = "UctZavierka2014mikrouctovna"
                 InicializujParametre("UctZavMikro", tempUserDirectory, lMenoXsd & ".xml", lMenoXsd & ".xsd", lMenoXsd & ".xml", lMenoXsd & ".xsd", lAke, lNeprepisuj)
                 UctZavierkaVFPm(lAke)
-            Case ObneDor.EcoSun.Data.eUctZavTypDefinicie.NUMIK
+            Case ObneDor.EcoSun.Data.eUctZavTypDefinicie.UctZavierkaVFPm
                 lMenoXsd = "UctZavierka2014mikrouctovna"
                 InicializujParametre("UctZavMikro", tempUserDirectory, lMenoXsd & ".xml", lMenoXsd & ".xsd", lMenoXsd & ".xml", lMenoXsd & ".xsd", lAke, lNeprepisuj)
                 UctZavierkaVFPm(lAke)
             ' MTAND2 uses the 2021 nonprofit header but the same row writer as the entrepreneur
             ' form.
-            Case ObneDor.EcoSun.Data.eUctZavTypDefinicie.MTAND2
+            Case ObneDor.EcoSun.Data.eUctZavTypDefinicie.UctZavierka2021NUJ
                 lMenoXsd = "UctZavierka2021neziskova"
                 InicializujParametre("UctZavNUJ", tempUserDirectory, lMenoXsd & ".xml", lMenoXsd & ".xsd", lMenoXsd & ".xml", lMenoXsd & ".xsd", lAke, lNeprepisuj)
                 UctZavierkaNUJ(lAke)
@@ -418,7 +418,7 @@ Public Class ExportToXmlUctZav
                 lXmlPath = lDPHRiadok.Definicia.XmlPath.Split(New Char() {CChar("|")})
                 If lXmlPath.Length > 1 Then
                     Select Case lDPHRiadok.Definicia.Zaradenie
-                        Case eUctZavZaradenie.Suvaha
+                        Case eUctZavZaradenie.Aktíva
                             If lDPHRiadok.BruttoZaok = 0 Then
                                 lXml.SetElementValueByParentPath(lXmlPath(0), lXmlPath(1), 0, 0, lXmlPath(1) & "s1", String.Empty)
                             Else
@@ -445,7 +445,7 @@ Public Class ExportToXmlUctZav
                                 lXml.SetElementValueByParentPath(lXmlPath(0), lXmlPath(1), 0, 0, lXmlPath(1), Zaokruhli(lDPHRiadok.MinRokZaok, 2))
                             End If
 
-                        Case eUctZavZaradenie.OCEportfolio
+                        Case eUctZavZaradenie.Pasíva
                             If lDPHRiadok.NettoZaok = 0 Then
                                 lXml.SetElementValueByParentPath(lXmlPath(0), lXmlPath(1), 0, 0, lXmlPath(1), String.Empty)
                             Else
@@ -456,7 +456,7 @@ Public Class ExportToXmlUctZav
                             Else
                                 lXml.SetElementValueByParentPath(lXmlPath(0), lXmlPath(1), 0, 0, lXmlPath(1), Zaokruhli(lDPHRiadok.MinRokZaok, 2))
                             End If
-                        Case eUctZavZaradenie.ZiskStrata
+                        Case eUctZavZaradenie.Výsledovka
                             If lDPHRiadok.NettoZaok = 0 Then
                                 lXml.SetElementValueByParentPath(lXmlPath(0), lXmlPath(1), 0, 0, lXmlPath(1), String.Empty)
                             Else
@@ -470,7 +470,7 @@ Public Class ExportToXmlUctZav
                     End Select
 
                     Select Case lDPHRiadok.Definicia.Zaradenie
-                        Case eUctZavZaradenie.Suvaha
+                        Case eUctZavZaradenie.Aktíva
 
                         Case Else
 
@@ -523,7 +523,7 @@ Public Class ExportToXmlUctZav
                 ' 12.9 gives "r012" and 1234 gives "r123". Numbers above 999 therefore share ids
                 ' with shorter ones.
                 lXmlId = "r" & lCislo.ToString.PadLeft(3, CChar("0")).Substring(0, 3)
-                If lDPHRiadok.Definicia.Zaradenie = eUctZavZaradenie.Suvaha Then
+                If lDPHRiadok.Definicia.Zaradenie = eUctZavZaradenie.Aktíva Then
                     If lDPHRiadok.BruttoZaok = 0 Then
                         ' Zero amounts are written as an empty element, not as "0".
                         lXml.SetElementValueByParentPath("//telo/ucPod1Suvaha/" & lXmlId, lXmlId, 0, 0, "s1", String.Empty)
@@ -550,7 +550,7 @@ Public Class ExportToXmlUctZav
                     End If
 
                 End If
-                If lDPHRiadok.Definicia.Zaradenie = eUctZavZaradenie.OdloZav Or lDPHRiadok.Definicia.Zaradenie = eUctZavZaradenie.OCEportfolio Then
+                If lDPHRiadok.Definicia.Zaradenie = eUctZavZaradenie.Pasíva Or lDPHRiadok.Definicia.Zaradenie = eUctZavZaradenie.Pasíva Then
                     If lDPHRiadok.NettoZaok = 0 Then
                         lXml.SetElementValueByParentPath("//telo/ucPod1Suvaha/" & lXmlId, lXmlId, 0, 0, "s5", String.Empty)
                     Else
@@ -563,7 +563,7 @@ Public Class ExportToXmlUctZav
                     End If
                 End If
             End If
-            If lDPHRiadok.Definicia.Vykaz = eUctZavVykaz.ZiskyStraty Then
+            If lDPHRiadok.Definicia.Vykaz = eUctZavVykaz.Výsledovka Then
                 lCislo = Convert.ToInt32(Int(lDPHRiadok.Definicia.PorCislo))
                 ' Profit-and-loss ids use two digits: 5 gives "r05" and 123 gives "r12".
                 lXmlId = "r" & lCislo.ToString.PadLeft(2, CChar("0")).Substring(0, 2)
@@ -607,7 +607,7 @@ Public Class ExportToXmlUctZav
                     lXml.SetElementValueByParentPath("//telo/ucMuj1Suvaha/" & lXmlId, lXmlId, 0, 0, "s2", Convert.ToInt32(lDPHRiadok.MinRokZaok))
                 End If
             End If
-            If lDPHRiadok.Definicia.Vykaz = eUctZavVykaz.ZiskyStraty Then
+            If lDPHRiadok.Definicia.Vykaz = eUctZavVykaz.Výsledovka Then
                 lCislo = Convert.ToInt32(Int(lDPHRiadok.Definicia.PorCislo))
                 lXmlId = "r" & lCislo.ToString.PadLeft(2, CChar("0")).Substring(0, 2)
 
