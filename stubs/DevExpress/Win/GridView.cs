@@ -252,7 +252,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             building = true; dgvSync = true;
             try
             {
-                var cols = VisibleColumns.ToList();
+                // A banded view draws the columns of its bands, and only a BandedGridColumn can stand in a band: a plain GridColumn added to it is never shown.
+                var cols = VisibleColumns.Where(c => !(this is BandedGrid.BandedGridView) || c is BandedGrid.BandedGridColumn).ToList();
                 if (!cols.SequenceEqual(shownCols) || d.Columns.Count != cols.Count)
                 {
                     d.Columns.Clear();

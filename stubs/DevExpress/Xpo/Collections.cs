@@ -107,8 +107,9 @@ namespace DevExpress.Xpo
             if (zoradene == null) return;
             var zoznam = zoradene.ToList(); items.Clear(); items.AddRange(zoznam);
         }
-        internal void AddInternal(object o) { if (!items.Contains(o)) items.Add(o); }
-        internal void RemoveInternal(object o) { items.Remove(o); }
+        // An association's reference set or cleared on a loaded collection: XPO tells the collection's binding (a grid over it shows the row).
+        internal void AddInternal(object o) { if (!items.Contains(o)) { items.Add(o); ListChanged?.Invoke(this, new ListChangedEventArgs(ListChangedType.ItemAdded, items.IndexOf(o))); } }
+        internal void RemoveInternal(object o) { if (items.Remove(o)) ListChanged?.Invoke(this, new ListChangedEventArgs(ListChangedType.Reset, -1)); }
         protected IList<object> Visible
         {
             get
