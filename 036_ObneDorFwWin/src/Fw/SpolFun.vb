@@ -147,6 +147,8 @@ Public Module SpolFun
             NastavLookUp(lLookUpEdit, lDisplayMember, Nothing, lDataMember, lStlpce, lSirkaPopupOkna)
             ' A Linq lookup's EditValue is the row's Oid; the row itself ("X!") goes through EditValueObject.
             CType(lLookUpEdit, bSearchLookUpEditLinq).jeLinq = True
+            ' The rows' class, by which the lookup's EditValueChanged fetches the row of a picked Oid (GetObjectByKey).
+            CType(lLookUpEdit, bSearchLookUpEditLinq).EditValueObjectType = CType(lQuery, QueryHelper).Typ
             If If(lDataMember, "").EndsWith("!") Then
                 Naviaz(lLookUpEdit, "EditValueObject", lEditCollection, lDataMember)
                 Return
