@@ -11,7 +11,7 @@ Public Class tSluzobnaCestaValidator
         Inherits ValidacnePravidlo
         Public Sub New()
             MyBase.New
-            PropertyName = "Datum!"
+            PropertyName = "SCOdchod!"
         End Sub
         Public Overrides Sub NastavDefaultChybu()
             Sprava = "Dátum musí byť zadaný"
@@ -20,7 +20,8 @@ Public Class tSluzobnaCestaValidator
 
         Public Overrides Function Validacia(ByVal BussinessObjekt As XPObjectObneDor) As Boolean
             NastavDefaultChybu()
-            Return CType(BussinessObjekt, tSluzobnaCesta).Datum <> Nothing
+            ' The leg's date is its departure (the leg forms fill SCOdchod; nothing fills Datum).
+            Return CType(BussinessObjekt, tSluzobnaCesta).SCOdchod <> Nothing
         End Function
     End Class
 
