@@ -96,6 +96,9 @@ Public NotInheritable Class SqlManagerOkno
 
     ''' <summary>The next file dialog is answered with cesta (typed in as the file name, then Open/Save).</summary>
     Public Shared Function KedSaPytaSubor(cesta As String) As System.Windows.Forms.Timer
+        ' Where the last folder used (kept by Mono between runs) is gone, Mono's dialog shows the Desktop and
+        ' refuses a save while the folder shown is missing: a machine without a Desktop gets the file's folder.
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Path.GetDirectoryName(cesta))
         Dim sledovac As New System.Windows.Forms.Timer With {.Interval = 150}
         AddHandler sledovac.Tick,
             Sub()
