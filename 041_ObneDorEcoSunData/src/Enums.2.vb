@@ -380,6 +380,8 @@ Public Enum eEmailExp1
     <Description("E-mail s FA odoslaný")> PDFFaOdoslany = 5
     ' s14g002k: names of the other data version the document windows (002, issue 23) use
     <Description("Uhradená")> Uhradena = 6
+    ' s16g002u: the state GridKontrolaVE sets when it releases a document (e-mail to be sent)
+    <System.ComponentModel.Browsable(False), Description("Odoslať")> Odoslat = 7
 End Enum
 
 Public Enum eIsDocKarta

@@ -16,4 +16,7 @@ Public Enum ePrepravca
     <Description("Osobný odber")> OsobnyOdber = 8
     <Description("TopTrans")> TopTrans = 9
     <Description("Calririo")> Calririo = 10
+    ' s16g002u: the other data version's carriers 002's GridKontrolaVE names (Slovak Post: not orderable there; print to the web invoice)
+    <Browsable(False), Description("Slovenská pošta")> Slovenska_posta = 11
+    <Browsable(False), Description("Tlač do webovej faktúry")> tlacDoWebovejFaktury = 12
 End Enum

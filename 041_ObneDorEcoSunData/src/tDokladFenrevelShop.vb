@@ -5,7 +5,7 @@ Imports ObneDor.Fw.Data
 
 
 <NonPersistent()>
-Public MustInherit Class tDokladFenrevelShop : Inherits XpoEcoSunObdobie
+Partial Public MustInherit Class tDokladFenrevelShop : Inherits XpoEcoSunObdobie
 
     Public Const STR_CM As String = "Cudzia mena"
     Public Const STR_Texty As String = "Texty"

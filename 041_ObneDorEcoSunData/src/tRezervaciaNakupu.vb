@@ -422,7 +422,7 @@ End Class
 ''' Plain class, not an XPO object, that carries one selected purchase or reservation and the
 ''' chosen quantity.
 ''' </summary>
-Public Class NakupnyVyber
+Partial Public Class NakupnyVyber
 
     <DXDisplayName(GetType(NakupnyVyber), "EcoSunDataRes", "NakupOid", "Identifikátor stavu nákupu")>
     Public Property NakupOid As Guid

@@ -216,16 +216,16 @@ Partial Public Class EditVE
         End If
 
 
-        Dim moduly As bBiTbCollection(Of DPDAddressesSenderId)
+        Dim moduly As Boolean
         moduly = ADE.Nastavenia.Global.FenrevelModulyDPD
         Dim InitCBE = _
             Sub(cbe As bComboBoxEdit, bl As bLayoutControlItem, DPDBindID As String, gOasisId As String)
 
                 ' The DPD fields are hidden when no DPD module is set up or the matching setting
                 ' is empty.
-                If ((moduly.Any) AndAlso (gOasisId <> String.Empty)) Then
-                    BindXpoComboBoxEditEnumZbierka(cbe, GetType(eDPDAddressesSenderId), "", gOasisId, isFiltrovana:=False)
-                    BindXpoComboBoxEditEnumZbierka(cbe, GetType(eDPDAddressesSenderId), DPDBindID, gOasisId, isFiltrovana:=False)
+                If ((moduly) AndAlso (gOasisId <> String.Empty)) Then
+                    BindXpoComboBoxEditEnumZbierka(cbe, GetType(String), "", gOasisId, isFiltrovana:=False)
+                    BindXpoComboBoxEditEnumZbierka(cbe, GetType(String), DPDBindID, gOasisId, isFiltrovana:=False)
                 Else
                     bl.Visibility = LayoutVisibility.Never
                 End If

@@ -68,7 +68,7 @@ Partial Public Class uPanelGridVe
                     If BarButtonItemVyraditZoSkladu.Enabled Then BarButtonItemVyraditZoSkladu.PerformClick()
                 Case Keys.T
                     ' Runs only when the Pelvino application setting is on.
-                    If ADE.SpolocneAppDataEcoSun.Pelvino Then GenerujDokladPreTreboCZ()
+                    If ADE.SpolocneAppDataEcoSun.Pelvino Then GenerujDokladPrePelvinoCZ()
                 Case Keys.K
                     KontrolaDLBaz()
             End Select

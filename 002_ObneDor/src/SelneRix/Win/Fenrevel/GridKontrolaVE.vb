@@ -275,11 +275,11 @@ Public Class GridKontrolaVE
                                     End If
                                 End If
 
-                            Case ObneDor.EcoSun.Data.ePrepravca._123kuriercz
+                            Case ObneDor.EcoSun.Data.ePrepravca.Kurier123Konto1
                                 Dim OZ As New Generovanie123kurier(ade, List, False)
                                 OZ.Generovat()
 
-                            Case ObneDor.EcoSun.Data.ePrepravca._123kurierskcz
+                            Case ObneDor.EcoSun.Data.ePrepravca.Kurier123Konto2
                                 Dim OZ As New Generovanie123kurier(ade, List, True)
                                 OZ.Generovat()
 
@@ -381,7 +381,7 @@ Public Class GridKontrolaVE
             ' returned.
             If Await sdsService.CreatePackages(List) Then
                 If ADE.SpolocneAppData.Baz Then
-                    For Each ldoklad In List
+                    For Each ldoklad As ObneDor.EcoSun.Data.tDokladVE In List
                         VyradDokladZoSkladu(ldoklad)
                     Next
                 End If
