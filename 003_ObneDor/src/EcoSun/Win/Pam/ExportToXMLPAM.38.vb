@@ -45,7 +45,7 @@ Namespace EcoSun.Win.Pam
             ' Period bounds are written as month and four-digit year, e.g. March 2026 as "032026".
             Dim xIscp = New iscp2026.iscp With {
                 .subor = New iscp2026.t_subor With {
-                    .zistovanie = t_suborZistovanie.Item0,
+                    .zistovanie = t_suborZistovanie.ISCPMPSVRSR104,
                     .obdobie_od = in_ObdobieOd.ToString("MMyyyy"),
                     .obdobie_do = in_ObdobieDo.ToString("MMyyyy"),
                     .sw_firma = My.Application.Info.CompanyName,

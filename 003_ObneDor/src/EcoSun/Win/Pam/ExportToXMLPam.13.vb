@@ -182,8 +182,8 @@ Partial Public Class ExportToXMLPam
         XMLVpp.cisloVykazu = $"{zobrazDatumAsplatnost.Month.ToString.PadLeft(2, "0")}99{zobrazDatumAsplatnost.Year.ToString}"
         Dim datumVyplaty As Date = DajDatumVyplaty(vlastnaOrg)
 
-        XMLVpp.typDoc = Data.vpp2026.VPPTypeTypDoc.VPP
-        XMLVpp.typVykazu = CType(IIf(charakterDavky = 2, Data.vpp2026.VPPTypeTypVykazu.VPP3, Data.vpp2026.VPPTypeTypVykazu.VPP1), Data.vpp2026.VPPTypeTypVykazu)
+        XMLVpp.typDoc = Data.vpp2026.VPPTypeTypDoc.VPP00001
+        XMLVpp.typVykazu = CType(IIf(charakterDavky = 2, Data.vpp2026.VPPTypeTypVykazu.O, Data.vpp2026.VPPTypeTypVykazu.R), Data.vpp2026.VPPTypeTypVykazu)
 
         XMLVpp.zamestnavatel = New Data.vpp2026.ZamestnavatelType
         XMLVpp.zamestnavatel.identifikacia = New Data.vpp2026.IdentifikaciaType
@@ -196,7 +196,7 @@ Partial Public Class ExportToXMLPam
             ' that long. IČO is used only when there is no DIČ.
             XMLVpp.zamestnavatel.identifikacia.identifikator.Item = vlastnaOrg.DIC.Substring(0, 10)
         ElseIf Not String.IsNullOrEmpty(vlastnaOrg.ICO) Then
-            XMLVpp.zamestnavatel.identifikacia.identifikator.ItemElementName = Data.vpp2026.ItemChoiceType.IC
+            XMLVpp.zamestnavatel.identifikacia.identifikator.ItemElementName = Data.vpp2026.ItemChoiceType.ico
             XMLVpp.zamestnavatel.identifikacia.identifikator.Item = vlastnaOrg.ICO
         Else
             ' This warning is a dialog, not a line in infoList. The export continues without an
@@ -237,7 +237,7 @@ Partial Public Class ExportToXMLPam
         ' exist.
         Dim lKumulativVykazSP As Data.tVykazSocialnaPoistovnaNepravidelny
         lKumulativVykazSP = CType(uow.FindObject(GetType(Data.tVykazSocialnaPoistovnaNepravidelny),
-                                                 CriteriaOperator.Parse($"{NameOf(Data.tVykazSocialnaPoistovnaNepravidelny.Mesiac)}=? And {NameOf(Data.tVykazSocialnaPoistovnaNepravidelny.Rok)}=? And {NameOf(Data.tVykazSocialnaPoistovnaNepravidelny.SocPoistovna)}.{NameOf(Data.XPObjectBase.Oid)}=?",
+                                                 CriteriaOperator.Parse($"{NameOf(Data.tVykazSocialnaPoistovnaNepravidelny.Mesiac)}=? And {NameOf(Data.tVykazSocialnaPoistovnaNepravidelny.Rok)}=? And {NameOf(Data.tVykazSocialnaPoistovnaNepravidelny.SocPoistovna)}.{NameOf(XPObjectBase.Oid)}=?",
                                                                         lAktualnyMesiac, lAktualnyRok, lSociálnaPoisťovna.Oid)), Data.tVykazSocialnaPoistovnaNepravidelny)
 
 

@@ -21,47 +21,47 @@ Namespace EcoSun.Win.Pam
         ''' NB and DPN variants handled by the caller, fall back to Item0.
         ''' </summary>
         Private Function DajTypZecRLFO(in_TypZEC As String) As EcoSun.Data.vpp2026.ZamestnanecType
-            Dim retVal As EcoSun.Data.vpp2026.ZamestnanecType = EcoSun.Data.vpp2026.ZamestnanecType.Item0
+            Dim retVal As EcoSun.Data.vpp2026.ZamestnanecType = EcoSun.Data.vpp2026.ZamestnanecType.ZEC
 
             Select Case in_TypZEC
                 Case "ZEC"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item0
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZEC
                 Case "ZECN"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item1
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECN
                 Case "ZECD1"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item2
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECD1
                 Case "ZECD1N"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item3
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECD1N
                 Case "ZECD2"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item4
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECD2
                 Case "ZECD2N"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item5
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECD2N
                 Case "ZECD3"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item6
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECD3
                 Case "ZECD3V"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item7
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECD3V
                 Case "ZECD3N"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item8
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECD3N
                 Case "ZECD3NV"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item9
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECD3NV
                 Case "ZECD4"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item10
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECD4
                 Case "ZECD4N"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item11
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECD4N
                 Case "ZECDN"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item13
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECDN
                 Case "ZECNRO"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item15
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECNRO
                 Case "ZECD1B"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item16
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECD1B
                 Case "ZECD1V"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item17
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECD1V
                 Case "ZECD2B"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item20
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECD2B
                 Case "ZECD2V"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item21
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECD2V
                 Case "ZECDVSP"
-                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.Item24
+                    retVal = EcoSun.Data.vpp2026.ZamestnanecType.ZECDVSP
             End Select
 
             Return retVal
@@ -119,15 +119,15 @@ Namespace EcoSun.Win.Pam
                         ' Retro periods before July 2018 get the older type. From then on, the
                         ' newer type is used.
                         If New Date(prilohaVykazu.RokSpatne, prilohaVykazu.MesiacSpatne, 1) < New Date(2018, 7, 1) Then
-                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.Item3
+                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.ZECD1N
                         Else
-                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.Item19
+                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.ZECD1NV
                         End If
                     ElseIf "|ZECD2NB|ZECD2DPN|".Contains("|" & parametreObdobia.DruhRLFO.TypZamestnancaSP & "|") AndAlso prilohaVykazu.VZSPZamestnanec > 0 Then
                         If New Date(prilohaVykazu.RokSpatne, prilohaVykazu.MesiacSpatne, 1) < New Date(2018, 7, 1) Then
-                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.Item5
+                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.ZECD2N
                         Else
-                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.Item23
+                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.ZECD2NV
                         End If
                     Else
                         ' If matching parameters exist but have no DruhRLFO, typZec keeps its
@@ -139,15 +139,15 @@ Namespace EcoSun.Win.Pam
                 If prilohaVykazu.PracovnyPomer IsNot Nothing AndAlso prilohaVykazu.PracovnyPomer.Parametre IsNot Nothing AndAlso prilohaVykazu.PracovnyPomer.Parametre.DruhRLFO IsNot Nothing Then
                     If "|ZECD1NB|ZECD1DPN|".Contains("|" & prilohaVykazu.PracovnyPomer.Parametre.DruhRLFO.TypZamestnancaSP & "|") AndAlso prilohaVykazu.VZSPZamestnanec > 0 Then
                         If New Date(prilohaVykazu.RokSpatne, prilohaVykazu.MesiacSpatne, 1) < New Date(2018, 7, 1) Then
-                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.Item3
+                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.ZECD1N
                         Else
-                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.Item19
+                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.ZECD1NV
                         End If
                     ElseIf "|ZECD2NB|ZECD2DPN|".Contains("|" & prilohaVykazu.PracovnyPomer.Parametre.DruhRLFO.TypZamestnancaSP & "|") AndAlso prilohaVykazu.VZSPZamestnanec > 0 Then
                         If New Date(prilohaVykazu.RokSpatne, prilohaVykazu.MesiacSpatne, 1) < New Date(2018, 7, 1) Then
-                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.Item5
+                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.ZECD2N
                         Else
-                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.Item23
+                            ppvr19.typZec = EcoSun.Data.vpp2026.ZamestnanecType.ZECD2NV
                         End If
                     Else
                         ppvr19.typZec = DajTypZecRLFO(prilohaVykazu.PracovnyPomer.Parametre.DruhRLFO.TypZamestnancaSP)

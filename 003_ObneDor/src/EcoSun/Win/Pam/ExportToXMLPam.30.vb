@@ -300,7 +300,7 @@ Partial Public Class ExportToXMLPam
         ' Evaluate gives Nothing when the year has no rows or no dates, and CDate then yields the
         ' default Date in year 1. That value passes the year check below, so today's date is
         ' written instead.
-        Dim lDatumVykonaniaRZD = CDate(uow.Evaluate(Of tPamRocneZD)(CriteriaOperator.Parse($"Max({tPamRocneZDBase.PropertyNameDatumVykonaniaRZD})"), CriteriaOperator.Parse($"{tPamRocneZDBase.PropertyNameRok}=?", rokHlasenia)))
+        Dim lDatumVykonaniaRZD = CDate(uow.Evaluate(Of tPamRocneZD)(CriteriaOperator.Parse($"Max({NameOf(tPamRocneZD.DatumVykonaniaRZD)})"), CriteriaOperator.Parse($"{NameOf(tPamRocneZD.Rok)}=?", rokHlasenia)))
 
         ' A latest settlement date from before the report year is also replaced by today.
         If lDatumVykonaniaRZD.Year < rokHlasenia Then
@@ -397,7 +397,7 @@ Partial Public Class ExportToXMLPam
         ' Cast4 takes the year's income rows whose annual settlement has VykonatRZD = False and
         ' whose MojaOrganizacia = True, sorted by employee surname. Cast5 below uses the opposite
         ' VykonatRZD value.
-        Dim lCollPamPrijmyZamest As New XPCollectionSun(Of tPamRocneZDPrijmy)(uow, CriteriaOperator.Parse($"{tPamRocneZDPrijmyBase.PropertyNameRocneZD}.{tPamRocneZDBase.PropertyNameVykonatRZD}=? And {tPamRocneZDPrijmyBase.PropertyNameMojaOrganizacia}=? And {tPamRocneZDPrijmyBase.PropertyNameRok}=?", False, True, rokHlasenia), New SortProperty() {pomPriezvSort})
+        Dim lCollPamPrijmyZamest As New XPCollectionSun(Of tPamRocneZDPrijmy)(uow, CriteriaOperator.Parse($"{NameOf(tPamRocneZDPrijmy.RocneZD)}.{NameOf(tPamRocneZD.VykonatRZD)}=? And {NameOf(tPamRocneZDPrijmy.MojaOrganizacia)}=? And {NameOf(tPamRocneZDPrijmy.Rok)}=?", False, True, rokHlasenia), New SortProperty() {pomPriezvSort})
 
         Dim i1 As Integer = 0
         Dim pomer As Integer = 0

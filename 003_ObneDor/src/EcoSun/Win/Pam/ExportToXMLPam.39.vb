@@ -21,7 +21,7 @@ Partial Public Class ExportToXMLPam
     Public Shared Sub InformacnaKartaVznikuPPMimoEU(ByVal in_Uow As Data.UnitOfWorkEcoSun, ByVal in_CestaXML As String,
                                                     ByVal in_karta As Data.tPamInfoKartaObcanEU, in_Tlacak As TlacakPracZmluvy)
 
-        Dim aNazovXML As String = ObneDor.EcoSun.Win.FormReports.XMLExport.InformacnaKartaXmlExporter.Export(in_karta, in_CestaXML, Nothing)
+        Dim aNazovXML As String = InformacnaKartaXmlExporter.Export(in_karta, in_CestaXML, Nothing)
 
         ObneDor.Fw.Win.Info.Oznam({"XML súbor Informačná karta:", aNazovXML})
 
@@ -38,7 +38,7 @@ Partial Public Class ExportToXMLPam
     Public Shared Sub InformacnaKartaZanikuPPEU(ByVal in_Uow As Data.UnitOfWorkEcoSun, ByVal in_CestaXML As String,
                                                 ByVal in_karta As Data.tPamInfoKartaObcanEU, in_Tlacak As TlacakPracZmluvy)
 
-        Dim aNazovXML As String = ObneDor.EcoSun.Win.FormReports.XMLExport.InformacnaKartaKoniecXmlExporter.ExportEu(in_karta, in_CestaXML, Nothing)
+        Dim aNazovXML As String = InformacnaKartaKoniecXmlExporter.ExportEu(in_karta, in_CestaXML, Nothing)
 
         ObneDor.Fw.Win.Info.Oznam({"XML súbor Informačná karta o skončení občana EÚ:", aNazovXML})
 
@@ -51,7 +51,7 @@ Partial Public Class ExportToXMLPam
                                                     ByVal in_karta As Data.tPamInfoKartaObcanEU, in_Tlacak As TlacakPracZmluvy)
 
         ' Same exporter as the EU variant, but ExportThirdCountry selects the third-country card.
-        Dim aNazovXML As String = ObneDor.EcoSun.Win.FormReports.XMLExport.InformacnaKartaKoniecXmlExporter.ExportThirdCountry(in_karta, in_CestaXML, Nothing)
+        Dim aNazovXML As String = InformacnaKartaKoniecXmlExporter.ExportThirdCountry(in_karta, in_CestaXML, Nothing)
 
         ObneDor.Fw.Win.Info.Oznam({"XML súbor Informačná karta o skončení občana tretej krajiny:", aNazovXML})
 

@@ -44,13 +44,13 @@ Partial Public Class ExportToXMLPam
             AndAlso prilohaVykazu.PracovnyPomer.Parametre.DruhRLFO IsNot Nothing Then
             'DPP a SD zamestnanci SK
             If prilohaVykazu.PracovnyPomer.Parametre.DruhRLFO.TypZamestnancaSP = "ZECDDPP" Then
-                subjekt.typZec = mvpp2026.ZamestnanecType.Item7
+                subjekt.typZec = mvpp2026.ZamestnanecType.ZECD3V
             ElseIf "|ZECD1B|ZECD1DPP|".Contains("|" & prilohaVykazu.PracovnyPomer.Parametre.DruhRLFO.TypZamestnancaSP & "|") _
                   AndAlso prilohaVykazu.VZSPZamestnanec > 0D Then
-                subjekt.typZec = mvpp2026.ZamestnanecType.Item15
+                subjekt.typZec = mvpp2026.ZamestnanecType.ZECD1V
             ElseIf "|ZECD2B|ZECD2DPP|".Contains("|" & prilohaVykazu.PracovnyPomer.Parametre.DruhRLFO.TypZamestnancaSP & "|") _
                   AndAlso prilohaVykazu.VZSPZamestnanec > 0D Then
-                subjekt.typZec = mvpp2026.ZamestnanecType.Item17
+                subjekt.typZec = mvpp2026.ZamestnanecType.ZECD2V
             Else
                 subjekt.typZec = DajTypZecRLFO_MVPP(prilohaVykazu.PracovnyPomer.Parametre.DruhRLFO.TypZamestnancaSP)
             End If

@@ -8,7 +8,7 @@ Imports DevExpress.Xpo
 Imports System.Xml
 Imports System.IO
 Imports System.Xml.Serialization
-Imports ObneDor.SelneRix.Data.mvpp2026
+Imports ObneDor.EcoSun.Data.mvpp2026
 Namespace EcoSun.Win.Pam
 Partial Public Class ExportToXMLPam
 
@@ -109,11 +109,11 @@ Partial Public Class ExportToXMLPam
         '' hlavicka XML-u
         MVPPData.obdobie = $"{uow.AplikaciaData.ROT.ObdobieStr}{uow.AplikaciaData.ROT.AppRok.Rok}"
         Dim datumVyplaty As Date = DajDatumVyplaty(org)
-        MVPPData.typDoc = MVPPTypeTypDoc.Item0
+        MVPPData.typDoc = MVPPTypeTypDoc.MVP00001
         MVPPData.denVyplaty = datumVyplaty.ToString("dd.MM.yyyy")
         ' IIf returns Object, so the CType is needed. charakterDavky 2 selects Item1, and any
         ' other value selects Item0.
-        MVPPData.typVykazu = CType(IIf(charakterDavky = 2, MVPPTypeTypVykazu.Item1, MVPPTypeTypVykazu.Item0), MVPPTypeTypVykazu)
+        MVPPData.typVykazu = CType(IIf(charakterDavky = 2, MVPPTypeTypVykazu.O, MVPPTypeTypVykazu.R), MVPPTypeTypVykazu)
         MVPPData.zamestnavatel = New mvpp2026.ZamestnavatelType With {
                 .identifikacia = New mvpp2026.IdentifikaciaType With {.variabilnySymbol = soc.VariabilnySymbol}
                 }
@@ -261,25 +261,25 @@ Partial Public Class ExportToXMLPam
         ' An unrecognised or differently cased code returns the enum value 0.
         DajTypZecRLFO_MVPP = 0
         Select Case in_TypZEC
-            Case "ZEC" : Return mvpp2026.ZamestnanecType._0
-            Case "ZECN" : Return mvpp2026.ZamestnanecType._1
-            Case "ZECD1" : Return mvpp2026.ZamestnanecType._2
-            Case "ZECD1N" : Return mvpp2026.ZamestnanecType._3
-            Case "ZECD2" : Return mvpp2026.ZamestnanecType._4
-            Case "ZECD2N" : Return mvpp2026.ZamestnanecType._5
-            Case "ZECD3" : Return mvpp2026.ZamestnanecType._6
-            Case "ZECD3V" : Return mvpp2026.ZamestnanecType._7
-            Case "ZECD3N" : Return mvpp2026.ZamestnanecType._8
-            Case "ZECD3NV" : Return mvpp2026.ZamestnanecType._9
-            Case "ZECD4" : Return mvpp2026.ZamestnanecType._10
-            Case "ZECD4N" : Return mvpp2026.ZamestnanecType._11
-            Case "ZECDN" : Return mvpp2026.ZamestnanecType._12
-            Case "ZECNRO" : Return mvpp2026.ZamestnanecType._13
-            Case "ZECD1B" : Return mvpp2026.ZamestnanecType._14
-            Case "ZECD1V" : Return mvpp2026.ZamestnanecType._15
-            Case "ZECD2B" : Return mvpp2026.ZamestnanecType._16
-            Case "ZECD2V" : Return mvpp2026.ZamestnanecType._17
-            Case "ZECDVSP" : Return mvpp2026.ZamestnanecType._18
+            Case "ZEC" : Return mvpp2026.ZamestnanecType.ZEC
+            Case "ZECN" : Return mvpp2026.ZamestnanecType.ZECN
+            Case "ZECD1" : Return mvpp2026.ZamestnanecType.ZECD1
+            Case "ZECD1N" : Return mvpp2026.ZamestnanecType.ZECD1N
+            Case "ZECD2" : Return mvpp2026.ZamestnanecType.ZECD2
+            Case "ZECD2N" : Return mvpp2026.ZamestnanecType.ZECD2N
+            Case "ZECD3" : Return mvpp2026.ZamestnanecType.ZECD3
+            Case "ZECD3V" : Return mvpp2026.ZamestnanecType.ZECD3V
+            Case "ZECD3N" : Return mvpp2026.ZamestnanecType.ZECD3N
+            Case "ZECD3NV" : Return mvpp2026.ZamestnanecType.ZECD3NV
+            Case "ZECD4" : Return mvpp2026.ZamestnanecType.ZECD4
+            Case "ZECD4N" : Return mvpp2026.ZamestnanecType.ZECD4N
+            Case "ZECDN" : Return mvpp2026.ZamestnanecType.ZECDN
+            Case "ZECNRO" : Return mvpp2026.ZamestnanecType.ZECNRO
+            Case "ZECD1B" : Return mvpp2026.ZamestnanecType.ZECD1B
+            Case "ZECD1V" : Return mvpp2026.ZamestnanecType.ZECD1V
+            Case "ZECD2B" : Return mvpp2026.ZamestnanecType.ZECD2B
+            Case "ZECD2V" : Return mvpp2026.ZamestnanecType.ZECD2V
+            Case "ZECDVSP" : Return mvpp2026.ZamestnanecType.ZECDVSP
         End Select
     End Function
 

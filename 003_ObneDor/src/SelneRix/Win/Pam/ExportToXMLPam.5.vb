@@ -3,7 +3,7 @@ Imports ObneDor.Fw.Win
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Base
 Imports ObneDor.SelneRix.Data
-Imports ObneDor.SelneRix.Win.Pam.eldp2015
+Imports ObneDor.EcoSun.Win.Pam.eldp2015
 Imports System.Windows.Forms
 Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
