@@ -2,13 +2,14 @@
 Namespace EcoSun.Win.Pam
 Partial Public Class ExportToXMLPam
     ' Keys of the wage items whose amounts the ISCP October data sums (NaplnIbaPreOktober). Another version kept them
-    ' cached; no file of this version fills them, so they stay empty and match no line.
-    Private m_MzdovaPolozkaNadcasyPreplatky As Guid?
-    Private m_MzdovaPolozkaZvyhodnenyNemocenskyPreplatok As Guid?
-    Private m_MzdovaPolozkaPriplatokZaNocnuPrac As Guid?
-    Private m_MzdovaPolozkaRocnaOdmena As Guid?
-    Private m_MzdovaPolozkaOdstupne As Guid?
-    Private m_MzdovaPolozkaOdmenaLekara As Guid?
+    ' cached; no file of this version fills them, so they stay Guid.Empty and match only lines with no wage item (none: every
+    ' computed line has its item).
+    Private m_MzdovaPolozkaNadcasyPreplatky As Guid
+    Private m_MzdovaPolozkaZvyhodnenyNemocenskyPreplatok As Guid
+    Private m_MzdovaPolozkaPriplatokZaNocnuPrac As Guid
+    Private m_MzdovaPolozkaRocnaOdmena As Guid
+    Private m_MzdovaPolozkaOdstupne As Guid
+    Private m_MzdovaPolozkaOdmenaLekara As Guid
 
     ''' <summary>
     ''' The second node layout TlacakPrehladyPam asks for with action 2411 when its tag is set. This version's node writer
