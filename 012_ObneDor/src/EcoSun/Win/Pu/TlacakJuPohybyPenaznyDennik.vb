@@ -122,7 +122,7 @@ Public Class TlacakJuPohybyPenaznyDennik
     ''' </history>
     Public Overrides Sub ChcemPridatVlastne()
 
-        If oTlacakTree.TypStav = TlacakForm.eTypStav.Tlac Then
+        If oTlacakTree.TypStav = eTypStav.MaVlastne Then
             Select Case oTlacakTree.ParentIndex
                 Case ETrieda.UT_JEDNOTLIVE.RD
                     ' Nie su podrozdelene
@@ -263,7 +263,7 @@ Public Class TlacakJuPohybyPenaznyDennik
             AddCriteria("PenaznyDennikDoklad.AgendaDennik.Oid = ?", AgendaOid)
 
         Else
-            fw.Info.Oznam("Nie je vybratá žiadna agenda.")
+            fw.Win.Info.Oznam("Nie je vybratá žiadna agenda.")
             Return False
 
         End If
@@ -330,10 +330,10 @@ Public Class TlacakJuPohybyPenaznyDennik
                End Function() = False Then
 
                 If Uow.AplikaciaData.ROT.AppRok.JeKalendarny Then
-                    fw.Info.Oznam("Vybrané dátumové obdobie nie je z aktuálneho roku.")
+                    fw.Win.Info.Oznam("Vybrané dátumové obdobie nie je z aktuálneho roku.")
 
                 Else
-                    fw.Info.Oznam($"Vybrané dátumové obdobie nepatrí do účtovného roka {Uow.AplikaciaData.ROT.AppRok.Rok}.")
+                    fw.Win.Info.Oznam($"Vybrané dátumové obdobie nepatrí do účtovného roka {Uow.AplikaciaData.ROT.AppRok.Rok}.")
 
                 End If
 
@@ -385,7 +385,7 @@ Public Class TlacakJuPohybyPenaznyDennik
 
         ' Choosing all documents adds no PV filter. Otherwise the document's PV is compared with
         ' the integer value of the chosen type.
-        If Not typDokladu = ePoklPohyb.All Then
+        If Not typDokladu = ePoklPohyb.Nič Then
             AddCriteria("PokladnaDoklad.PV = ?", CInt(typDokladu))
         End If
 
