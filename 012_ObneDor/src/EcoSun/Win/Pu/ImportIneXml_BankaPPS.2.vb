@@ -1,4 +1,3 @@
-#If XPO Then
 Imports ObneDor.EcoSun.Data
 Imports ObneDor.EcoSun.Data.Pu
 Imports ObneDor.EcoSun.Data.Pu.CisloDokladuDal
@@ -16,40 +15,12 @@ Namespace EcoSun.Win.Pu
 Partial Public Class ImportIneXml_BankaPPS
     Inherits ObneDor.Fw.Win.bXtraForm
 
-    Friend WithEvents BLayoutControlMain As ObneDor.Fw.Win.bLayoutControl
-    Friend WithEvents BButtonEditAdresar As ObneDor.Fw.Win.bButtonEdit
-    Friend WithEvents BSimpleButtonZrusit As ObneDor.Fw.Win.bSimpleButton
-    Friend WithEvents BSimpleButtonImport As ObneDor.Fw.Win.bSimpleButton
-    Friend WithEvents Root As ObneDor.Fw.Win.bLayoutControlGroup
-    Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents BLayoutControlItemImport As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItemZrusit As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BLayoutControlItemAdresar As ObneDor.Fw.Win.bLayoutControlItem
-    Friend WithEvents BButtonEditSubor As ObneDor.Fw.Win.bButtonEdit
-    Friend WithEvents BLayoutControlItemSubor As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BLookUpEditSklad As ObneDor.Fw.Win.bLookUpEditXpc
-    Friend WithEvents BLayoutControlItemSklad As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents CheckEditFajkaKatalog As DevExpress.XtraEditors.CheckEdit
-    Friend WithEvents LayoutControlItemFajkaKatalog As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BButtonEditSuborPol As ObneDor.Fw.Win.bButtonEdit
-    Friend WithEvents BLayoutControlItemSuborPol As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BLookUpEditTypDokladu As ObneDor.Fw.Win.bLookUpEdit
-    Friend WithEvents BLayoutControlItemTypDokladu As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BLookUpEditTypDokladuEU As ObneDor.Fw.Win.bLookUpEdit
-    Friend WithEvents BLayoutControlItemTypDokladuEU As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BLookUpEditTypDokladuEUmimo As ObneDor.Fw.Win.bLookUpEdit
-    Friend WithEvents BLayoutControlItemTypDokladuEUmimo As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents pObjektImportuBanka As DevExpress.XtraLayout.SimpleLabelItem
-    Friend WithEvents BLinkLabelPozrietSubor As ObneDor.Fw.Win.bLinkLabel
-    Friend WithEvents BLayoutControlItemPozriet As ObneDor.Fw.Win.bLayoutControlItem
 
     Sub New()
         MyBase.New()
         InitializeComponent()
     End Sub
 
-    Dim lodkial As String
-    Dim lObjektImportu As tBankovyDokladPol
 
     Sub New(ByVal lAplikaciaWin As AplikaciaWin, ByVal odkial As String, Optional ByVal objektImportu As ObneDor.EcoSun.Data.tBankovyDokladPol = Nothing)
         MyBase.New(lAplikaciaWin)
@@ -84,8 +55,6 @@ Partial Public Class ImportIneXml_BankaPPS
         Return True
     End Function
 
-    Dim tempUserDirectory As String
-    Dim writerTXT As System.IO.StreamWriter
     ''' <summary>
     ''' koduje do utf-8 bez "BOM", bez BOM netlači v runme všeličo, a hlavne tie divné znaky do prvého riadku
     ''' </summary>
@@ -94,7 +63,6 @@ Partial Public Class ImportIneXml_BankaPPS
 
 
     Dim resultFileName As String = "PPS_protokol.txt"
-    Dim celkomSpolu As Decimal = 0D
     ''' <summary>
     ''' Spusti la import vsetkych suborov v zadanom adresari do Xpo objektov
     ''' </summary>
@@ -188,4 +156,3 @@ Partial Public Class ImportIneXml_BankaPPS
 
 End Class
 End Namespace
-#End If

@@ -296,7 +296,7 @@ Partial Public Class ImportIneXml_BankaPPS
             lRetVal.Oid = Guid.NewGuid()
             lRetVal.CisloDokladu = CLng(cislo_dok2)
             ' Berieme podla druhu dokladu
-            dd = luow.FindObject(Of tDruhUctDokladu)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"{NameOf(tDennikDoklad.DruhDokladu.Druh)} = ?", listDataPackDoklad0.Item("Cis_Dok").InnerText.Substring(0, 2)))
+            dd = luow.FindObject(Of tDruhUctDokladu)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"{NameOf(tDruhUctDokladu.Druh)} = ?", listDataPackDoklad0.Item("Cis_Dok").InnerText.Substring(0, 2)))
             If dd Is Nothing Then
                 Using luowx As New UnitOfWorkEcoSun(luow.AplikaciaData)
                     dd = New tDruhUctDokladu(luowx)
@@ -305,7 +305,7 @@ Partial Public Class ImportIneXml_BankaPPS
                     luowx.CommitChanges()
                 End Using
             End If
-            dd = luow.FindObject(Of tDruhUctDokladu)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"{NameOf(tDennikDoklad.DruhDokladu.Druh)} = ?", listDataPackDoklad0.Item("Cis_Dok").InnerText.Substring(0, 2)))
+            dd = luow.FindObject(Of tDruhUctDokladu)(DevExpress.Data.Filtering.CriteriaOperator.Parse($"{NameOf(tDruhUctDokladu.Druh)} = ?", listDataPackDoklad0.Item("Cis_Dok").InnerText.Substring(0, 2)))
             lRetVal.DruhDokladu = dd
             lRetVal.Datum = Date.ParseExact(listDataPackDoklad0.Item("Datum").InnerText, "dd.MM.yyyy", Nothing)
         Else

@@ -107,13 +107,13 @@ Partial Public Class ImportIneXml_BankaPPS
 
         ' The line count only feeds the progress display. With CR line ends it is the number of
         ' CRs. With LF only it is the LF count minus one, e.g. three LFs give 2.
-        nPocetRiadkov = nObsahSuboru.PocetVyskytov(vbCr)
+        nPocetRiadkov = Retazce.PocetVyskytov(nObsahSuboru, vbCr)
 
         If nPocetRiadkov = 0 Then
-            nPocetRiadkov = nObsahSuboru.PocetVyskytov(vbLf) - 1
+            nPocetRiadkov = Retazce.PocetVyskytov(nObsahSuboru, vbLf) - 1
         End If
 
-        AktualizujProgress(pSubor.FullName, String.Empty, nPocetRiadkov.ToString, -1, True, False)
+        AplikaciaWin.AktualizujProgress(pSubor.FullName, String.Empty, nPocetRiadkov.ToString, -1, True, False)
 
         ' Empty pieces, such as the one after a final LF, are skipped below. x still counts them,
         ' so progress follows raw lines.
@@ -139,7 +139,7 @@ Partial Public Class ImportIneXml_BankaPPS
             ' here catches it. Lines already committed stay saved and the file is not moved to the
             ' backup folder.
             cisloFak = CInt(Riadok.Substring(0, 8))
-            AktualizujProgress(String.Format("{0}: {1}/{2}", Riadok.Split(";")(0), x, nPocetRiadkov), String.Empty, String.Empty, x, False, False)
+            AplikaciaWin.AktualizujProgress(String.Format("{0}: {1}/{2}", Riadok.Split(";")(0), x, nPocetRiadkov), String.Empty, String.Empty, x, False, False)
 
             '  Hlavička
             taxDoklad = VytvorHlavickuTxtFaktura(Riadok, uow)
@@ -180,7 +180,7 @@ Partial Public Class ImportIneXml_BankaPPS
             taxDoklad.Prepocet()
             uow.CommitChanges()
         Next
-        AktualizujProgress(String.Empty, String.Empty, String.Empty, -3, False, False)
+        AplikaciaWin.AktualizujProgress(String.Empty, String.Empty, String.Empty, -3, False, False)
 
         ' Presunie súbor z adresáre pAdresar do adresára pZaloha, nesmie sa presunúť súbor v adresáry pZaloha
 
@@ -417,7 +417,7 @@ Partial Public Class ImportIneXml_BankaPPS
             ' vytvaranie hlavicky katalog/sklad
             nKarta = New tKartaSkladova(nNewUOW)
             nKarta.Katalog = nKatalog
-            nKarta.Typ = eTypKarty.Katalog   ' štandard Skladová karta tKartaSklad.Typ  = 0
+            nKarta.Typ = eTypKarty.Tovar   ' štandard Skladová karta tKartaSklad.Typ  = 0
             nKarta.Sklad = nNewUOW.GetObjectByOid(Of tSklad)(contiSklad)
 
             ' Poznamka
@@ -466,7 +466,7 @@ Partial Public Class ImportIneXml_BankaPPS
             ' vytvaranie hlavicky katalog/sklad
             nKarta = New tKartaSkladova(nNewUOW)
             nKarta.Katalog = nKatalog
-            nKarta.Typ = eTypKarty.Katalog   ' štandard Skladová karta tKartaSklad.Typ  = 0
+            nKarta.Typ = eTypKarty.Tovar   ' štandard Skladová karta tKartaSklad.Typ  = 0
             nKarta.Sklad = nNewUOW.GetObjectByOid(Of tSklad)(contiSklad)
 
             nNewUOW.CommitChanges()

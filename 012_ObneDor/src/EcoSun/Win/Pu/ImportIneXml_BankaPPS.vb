@@ -65,10 +65,8 @@ Partial Public Class ImportIneXml_BankaPPS
     Private tempUserDirectory As String
     Private writerTXT As System.IO.StreamWriter
 
-    Private utf8WithoutBom As System.Text.UTF8Encoding
     Private showAfterCreate As Boolean
 
-    Private resultFileName As String
     ''' <summary>
     ''' Decimal keeps base-10 sums exact: 0.1 + 0.2 gives 0.3, where Double gives
     ''' 0.30000000000000004.
