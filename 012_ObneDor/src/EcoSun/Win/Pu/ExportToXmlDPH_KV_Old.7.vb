@@ -56,7 +56,7 @@ Namespace EcoSun.Win.Pu
 
                 ' Tax is taken from DphKV, not DphVykaz. The base comes from ZakladVykaz. Other
                 ' rate types are ignored.
-                If itemKeyDoklad.TypDph = eDphTyp._0 Then
+                If itemKeyDoklad.TypDph = eDphTyp.Základná Then
                     Dph24 = dphItmKV
                     Zaklad24 = zakladItm
                 End If
@@ -123,7 +123,7 @@ Namespace EcoSun.Win.Pu
                     Function(x) x.DphSadzba.TypDph = itemKeyDoklad.TypDph _
                    ).Sum(Function(x) x.ZakladVykaz)
 
-                If itemKeyDoklad.TypDph = eDphTyp._0 Then
+                If itemKeyDoklad.TypDph = eDphTyp.Základná Then
                     Dph24 = dphItmKV
                     Zaklad24 = zakladItm
                 End If

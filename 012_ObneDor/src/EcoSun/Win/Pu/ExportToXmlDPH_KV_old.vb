@@ -32,13 +32,13 @@ Namespace EcoSun.Win.Pu
             ' Types A, B and C all use the same template. Any other type returns without producing
             ' a file.
             Select Case lKontrolnyVykaz.Definicia.TypVykazu
-                Case eTypKontrolnyVykaz.KontrolnyVykazA
+                Case eTypKontrolnyVykaz.KontrolnyVyk2014
                     DavkaId1 = "DPHKontrolnyVykaz2016"
                     Me.InicializujParametre("DPHDP", tempUserDirectory, DavkaId1 & ".xml", DavkaId1 & ".xsd", DavkaId1 & ".xml", DavkaId1 & ".xsd", lAke, lNeprepisuj)
                     Me.DanovePriznanie2Xml2016(lAke)
 
 
-                Case eTypKontrolnyVykaz.KontrolnyVykazB, eTypKontrolnyVykaz.KontrolnyVykazC
+                Case eTypKontrolnyVykaz.KontrolnyVyk2016, eTypKontrolnyVykaz.KontrolnyVyk2016v3
                     DavkaId1 = "DPHKontrolnyVykaz2016"
                     Me.InicializujParametre("DPHDP", tempUserDirectory, DavkaId1 & ".xml", DavkaId1 & ".xsd", DavkaId1 & ".xml", DavkaId1 & ".xsd", lAke, lNeprepisuj)
                     Me.DanovePriznanie2Xml2016(lAke)
