@@ -29,7 +29,7 @@ Public Class TlacakPuObdobie
         MyBase.New(lParamParEcoSun, lstruTlacakTree, lAplikaciaWinEcoSun)
         InitializeComponent()
         ' Starts as the movement report, and the unit of work is created for this panel.
-        TypTlacenia = eTypTlaceniaTlacak.Pohyby_na_uctoch
+        TypTlacenia = eTypTlaceniaTlacak.Report
         Uow = New UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
     End Sub
 
@@ -68,7 +68,7 @@ Public Class TlacakPuObdobie
     End Function
 
     Public Overrides Sub ChcemPridatVlastne()
-        If oTlacakTree.TypStav = eTypStav.ROZPRACOVANE Then
+        If oTlacakTree.TypStav = eTypStav.MaVlastne Then
             Select Case oTlacakTree.ParentIndex
                 Case eReportPreview.RPT_PU_HlavnaKnihaPohyby
                     If CBool(BCheckEditPoHS.EditValue) Then
@@ -131,12 +131,12 @@ Public Class TlacakPuObdobie
                 Dim ldatObd As String = DajDatumoveObdobiePreHlavicku(lParamPreUow.ObdobieOd, lParamPreUow.ObdobieDo)
 
                 Select Case UPanelVyberObdobia1.GetSposobVyberuObdobia
-                    Case uPanelObdobiaPreDennik.eSposobVyberuObdobia.Jedno, uPanelObdobiaPreDennik.eSposobVyberuObdobia.Vsetky
+                    Case uPanelObdobiaPreDennik.eSposobVyberuObdobia.Aktualne, uPanelObdobiaPreDennik.eSposobVyberuObdobia.Vybrane
                         ' "Jedno" and "Všetky" both filter to the single selected period. In
                         ' "Interval" mode no filter is applied here.
                         lDenniky = From x In lDenniky Where x.ObdobieMesiac = UPanelVyberObdobia1.VybraneObdobie
 
-                    Case uPanelObdobiaPreDennik.eSposobVyberuObdobia.OdZaciatku
+                    Case uPanelObdobiaPreDennik.eSposobVyberuObdobia.Interval
                         If DirectCast(Uow, UnitOfWorkSun).AplikaciaData.ROT.AppRok.JeKalendarny Then
                             ' A calendar year filters by the posting month. Otherwise the stored
                             ' accounting period is used, because periods need not match calendar
@@ -226,9 +226,9 @@ Public Class TlacakPuObdobie
         Dim lRet As New List(Of Integer)
 
         Select Case UPanelVyberObdobia1.GetSposobVyberuObdobia
-            Case uPanelObdobiaPreDennik.eSposobVyberuObdobia.Jedno, uPanelObdobiaPreDennik.eSposobVyberuObdobia.Vsetky
+            Case uPanelObdobiaPreDennik.eSposobVyberuObdobia.Aktualne, uPanelObdobiaPreDennik.eSposobVyberuObdobia.Vybrane
                 lRet.Add(UPanelVyberObdobia1.VybraneObdobie)
-            Case uPanelObdobiaPreDennik.eSposobVyberuObdobia.Interval
+            Case uPanelObdobiaPreDennik.eSposobVyberuObdobia.Vsetky
                 If DirectCast(Uow, UnitOfWorkSun).AplikaciaData.ROT.AppRok.JeKalendarny Then
                     For jj As Integer = 1 To 12
                         lRet.Add(jj)
@@ -240,7 +240,7 @@ Public Class TlacakPuObdobie
                     Next
                 End If
 
-            Case uPanelObdobiaPreDennik.eSposobVyberuObdobia.OdZaciatku
+            Case uPanelObdobiaPreDennik.eSposobVyberuObdobia.Interval
                 If DirectCast(Uow, UnitOfWorkSun).AplikaciaData.ROT.AppRok.JeKalendarny Then
                     Dim lObdOd As Integer = UPanelVyberObdobia1.VybranyIntervalOd
                     Dim lObdDo As Integer = UPanelVyberObdobia1.VybranyIntervalDo

@@ -10,7 +10,7 @@ Namespace SelneRix.Win.Pu
 ''' the ledger tHlavnaKniha: one row per account (and cost centre) with the opening period 00 and the periods 01-12
 ''' (MaDatNN, DalNN, PocstavNN, OkStavNN; balances on the account's side, see tHlavnaKniha.NapocitajRozdiely).
 ''' </summary>
-Public Class VypocetTlacakHlavnaKniha
+Partial Public Class VypocetTlacakHlavnaKniha
     Public uow As UnitOfWorkEcoSun
     ''' <summary>The rows of the ledger prints (tTlacakHlavnaKniha), filled by the Vypocet... methods that take no collection.</summary>
     Public prehladDokladovCollection As XPCollectionSunDisplay
