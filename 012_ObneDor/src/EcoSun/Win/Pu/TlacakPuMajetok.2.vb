@@ -38,7 +38,7 @@ Partial Public Class TlacakPuMajetok
     End Function
 
     Public Overrides Sub ChcemPridatVlastne()
-        If oTlacakTree.TypStav = eTypStav.Editacia Then
+        If oTlacakTree.TypStav = eTypStav.MaVlastne Then
             Select Case oTlacakTree.ParentIndex
                 Case 901 : PridajVlastne(oTlacakTree, "RPT_PU_PrehladMajetku")
                 Case 903 : PridajVlastne(oTlacakTree, "RPT_PU_UctovneOdpisyNew")

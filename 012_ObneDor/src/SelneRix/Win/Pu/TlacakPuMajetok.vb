@@ -17,33 +17,33 @@ Namespace EcoSun.Win.Pu
             Dim zoznamMajetkuZoSession = (From x As tOdpisovanyMajetok In New DevExpress.Xpo.XPQuery(Of tOdpisovanyMajetok)(Uow) Where x.DatumZaradenia.Date <= datumDo.Date AndAlso x.Neplatny = False).ToList
 
             If vybraneHS IsNot Nothing Then
-                ' When an HS filter is given, assets whose category chain has no Hs2 are dropped.
-                zoznamMajetkuZoSession = zoznamMajetkuZoSession.Where(Function(a) ((CType(a.Material, tSkupinaZasobMaterial)?.NadradenaKategoria)?.NadradenaKategoria)?.NadradenaKategoria?.NadradenaKolonaHs.Hs?.Hs2 IsNot Nothing AndAlso vybraneHS.OfType(Of Hs2Enums.Hs2).Contains(CType(a.Material, tSkupinaZasobMaterial).NadradenaKategoria.NadradenaKategoria.NadradenaKolonaHs.Hs.Hs2)).ToList
+                ' When an HS filter is given, an asset with no HS matches only the empty (Guid.Empty) item.
+                zoznamMajetkuZoSession = zoznamMajetkuZoSession.Where(Function(a) vybraneHS.OfType(Of Guid).Contains(If(a.HS?.Oid, Guid.Empty))).ToList
             End If
 
             If vybraneUcty IsNot Nothing Then
-                zoznamMajetkuZoSession = zoznamMajetkuZoSession.Where(Function(a) vybraneUcty.OfType(Of tUcetUctovyRozvrh).Contains(a.Material.Ucet)).ToList
+                zoznamMajetkuZoSession = zoznamMajetkuZoSession.Where(Function(a) vybraneUcty.OfType(Of Guid).Contains(If(a.UcetMajetku?.Oid, Guid.Empty))).ToList
             End If
 
             If vybraneSkupiny IsNot Nothing Then
-                ' Material and its parent category must both be tSkupinaZasobMaterial, or this
-                ' throws.
-                zoznamMajetkuZoSession = (From a In zoznamMajetkuZoSession Let nazovSkupiny = (DirectCast(DirectCast(a.Material, tSkupinaZasobMaterial).NadradenaKategoria, tSkupinaZasobMaterial).NazovSkupiny) Where vybraneSkupiny.OfType(Of String).Contains(nazovSkupiny) Select a).ToList
+                ' The asset's accounting depreciation group at datumDo, as the group list shows it.
+                ' No group matches no item.
+                zoznamMajetkuZoSession = (From a In zoznamMajetkuZoSession Let nazovSkupiny = tTlacakPrehladMajetku.DajOdpisovuSkupinu(a, datumDo).Uctovna Where vybraneSkupiny.OfType(Of String).Contains(nazovSkupiny) Select a).ToList
             End If
 
             If vybraneKategorie IsNot Nothing Then
-                zoznamMajetkuZoSession = zoznamMajetkuZoSession.Where(Function(a) vybraneKategorie.OfType(Of Long?).Contains(DirectCast(DirectCast(a.Material, tSkupinaZasobMaterial).NadradenaKategoria, tSkupinaZasobMaterial).Kod)).ToList
+                zoznamMajetkuZoSession = zoznamMajetkuZoSession.Where(Function(a) vybraneKategorie.OfType(Of Guid).Contains(If(a.Kategoria1?.Oid, Guid.Empty))).ToList
             End If
 
             ' AndAlso binds tighter than OrElse. An asset qualifies if it is not retired, has a
             ' positive residual value in the period covering datumOd and is written off after
             ' datumOd, or if neither its retirement nor its write-off falls on or before datumOd.
             ' Missing dates count as Date.MaxValue.
-            zoznamMajetku.AddRange(zoznamMajetkuZoSession.Where(Function(x) (x.DajHistoriuZostatkovychCien(datumOd, datumDo)?.FirstOrDefault(Function(a) a.Obdobie.Datum.Date <= datumOd.Date AndAlso a.Obdobie.DatumDo IsNot Nothing AndAlso a.Obdobie.DatumDo.Value.Date >= datumOd.Date)?.ZostatkovaCena > 0 AndAlso x.DatumVyradenia Is Nothing AndAlso (If(x.DatumOdpisaneho, Date.MaxValue).Date > datumOd.Date) OrElse (If(x.DatumVyradenia, Date.MaxValue).Date > datumOd.Date AndAlso If(x.DatumOdpisaneho, Date.MaxValue).Date > datumOd.Date))))
+            zoznamMajetku.AddRange(zoznamMajetkuZoSession.Where(Function(x) (x.DajUctovnyZostatok(datumOd.Month, datumOd.Year) > 0 AndAlso Not x.Vyradeny AndAlso (If(DajDatumOdpisaneho(x), Date.MaxValue).Date > datumOd.Date) OrElse (If(x.Vyradeny, x.DatumVyradenia, Date.MaxValue).Date > datumOd.Date AndAlso If(DajDatumOdpisaneho(x), Date.MaxValue).Date > datumOd.Date))))
 
             If EditZahrnutVyradenyMajetok.Checked = True Then
                 ' Except skips assets that are already listed.
-                zoznamMajetku.AddRange((zoznamMajetkuZoSession.Except(zoznamMajetku)).Where(Function(a) (DajPrvyMesiac(datumOd) > DajPrvyMesiac(If(a.DatumVyradenia, Date.MaxValue))) OrElse If(a.DatumOdpisaneho, Date.MaxValue) <= datumDo) _
+                zoznamMajetku.AddRange((zoznamMajetkuZoSession.Except(zoznamMajetku)).Where(Function(a) (DajPrvyMesiac(datumOd) > DajPrvyMesiac(If(a.Vyradeny, a.DatumVyradenia, Date.MaxValue))) OrElse If(DajDatumOdpisaneho(a), Date.MaxValue) <= datumDo) _
                                        )
             End If
 
