@@ -38,8 +38,9 @@ Namespace EcoSun.Win.Pu
         Private Function DajPohyby(datumOd As Date, datumDo As Date, sposobTlace As tTlacakPrehladMajetku.eSposobTlaceMajetku,
                                    vybraneHS As List(Of Object), vybraneSkupiny As List(Of Object), vybraneUcty As List(Of Object),
                                    vybraneKategorie As List(Of Object)) As List(Of tPohybMajetok)
+            Dim od As Date = datumOd.Date, poDen As Date = datumDo.Date.AddDays(1)
             Dim pohyby = (From p As tPohybMajetok In New XPQuery(Of tPohybMajetok)(Uow)
-                          Where p.Datum >= datumOd.Date AndAlso p.Datum < datumDo.Date.AddDays(1) AndAlso p.Karta IsNot Nothing AndAlso p.Karta.Neplatny = False).ToList
+                          Where p.Datum >= od AndAlso p.Datum < poDen AndAlso p.Karta IsNot Nothing AndAlso p.Karta.Neplatny = False).ToList
 
             If sposobTlace = tTlacakPrehladMajetku.eSposobTlaceMajetku.ubytkyMajetku Then
                 pohyby = pohyby.Where(Function(p) p.JeZnizenieVyradenie).ToList
