@@ -86,14 +86,9 @@ Partial Public Class _frmEditDetail
         Zrus()
     End Sub
 
-    ''' <summary>Saves and opens a new record of the same kind from the grid.</summary>
+    ''' <summary>Saves and goes on with a new record of the same kind in the same form.</summary>
     Public Overridable Sub BarKlikNovy()
-        If Uloz(SavedType.SaveAndNew) Then
-            Dim panel = PanelGridParent
-            DialogResult = DialogResult.OK
-            Close()
-            panel?.EditacnyFormularSpust(EditMod.Novy)
-        End If
+        If Uloz(SavedType.SaveAndNew) Then NovyZaznamVTomtoFormulari()
     End Sub
 
     ''' <summary>Saves and opens a copy of the stored record from the grid.</summary>
