@@ -39,4 +39,6 @@ Public Enum VirtualMasterDetailMode
     NormalDetailMode = Detail
     <Global.System.ComponentModel.Browsable(False)> Jeden = 1012
     [Off] = Disabled
+    ' s16g002t: the opposite of [Off] (002 EditJednostrannyZapocet designer): the master view is on
+    [True] = Master
 End Enum

@@ -412,6 +412,8 @@ Public Enum eAkaCenaTyp
     <Description("Nákupná s ON")> <DescriptionEN("Purchase price incl. acquisition costs")> NákupnáON = 40
     <Description("Skladová")> <DescriptionEN("Inventory cost")> Skladová = 20
     <Description("Kalkulačná")> <DescriptionEN("Calculated price")> Kalkulačná = 30
+    ' s16g002t: the other version's "entered" price kind 002's Vyroba prices a production receipt with (order value / quantity)
+    <Browsable(False)> Zadana = 50
 End Enum
 
 ''' <summary>

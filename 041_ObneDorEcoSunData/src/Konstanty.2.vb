@@ -84,6 +84,12 @@ Public Enum eTypPolozkyJednostrannehoZapoctu
     Predfaktura = 4
     <System.ComponentModel.Description("Predfaktúra2")>
     Predfaktura2 = 5
+    ' s16g002t: the other version's kinds 002's offset windows (EditJednostrannyZapocet, uPanelGridJednostrannyZapocet) name
+    <System.ComponentModel.Browsable(False)> ZalohovaFaktura = 6
+    <System.ComponentModel.Browsable(False)> ZF = 7
+    <System.ComponentModel.Browsable(False)> QD = 8
+    <System.ComponentModel.Browsable(False)> RP = 9
+    <System.ComponentModel.Browsable(False)> PredFaktura_KoncovyDoklad = 10
 End Enum
 
 ''' <summary>

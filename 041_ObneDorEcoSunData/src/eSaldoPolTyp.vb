@@ -14,4 +14,7 @@ Public Enum eSaldoPolTyp
     ' g012d: names of 038's VFP import (ImportVfpPU, FixedAssetVfpImport)
     Uctovny = 7
     Dane = 8
+    ' s16g002t: the other version's item kinds 002's offset windows leave out of their "all items offset" checks
+    <System.ComponentModel.Browsable(False)> Operacny_konecny_KU_alebo_konecny = 9
+    <System.ComponentModel.Browsable(False)> Dobropis_do_vyrovnania = 10
 End Enum

@@ -123,7 +123,7 @@ Public Class Vyroba
 
         For Each pol As tPol In Doklad.PolozkyBase
             If pol.SkladKarta?.Katalog Is Nothing Then Continue For
-            If pol.SkladKarta.Typ <> eTypKarty.Produkt Then Continue For 'kontrola ci produkt
+            If pol.SkladKarta.Typ <> eTypKarty.Výrobok Then Continue For 'kontrola ci produkt
 
             Dim KomponentyCollection = pol.SkladKarta.Komponenty
             ' When VpKomponentare is on and the production order line has its own component list,
@@ -868,29 +868,29 @@ Public Class Vyroba
             ' On a warehouse marked Neviazany the card's own price is used; otherwise the catalog
             ' price is used.
             Select Case lDokladPrijem.Typ.AkaCena
-                Case eAkaCenaTyp.Cena1
-                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph1Neviazana, VyrObj.Katalog.CenaBezDph1)
-                Case eAkaCenaTyp.Cena2
-                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph2Neviazana, VyrObj.Katalog.CenaBezDph2)
-                Case eAkaCenaTyp.Cena3
-                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph3Neviazana, VyrObj.Katalog.CenaBezDph3)
-                Case eAkaCenaTyp.Cena4
-                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph4Neviazana, VyrObj.Katalog.CenaBezDph4)
-                Case eAkaCenaTyp.Cena5
-                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph5Neviazana, VyrObj.Katalog.CenaBezDph5)
-                Case eAkaCenaTyp.Cena6
-                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph6Neviazana, VyrObj.Katalog.CenaBezDph6)
-                Case eAkaCenaTyp.Cena7
-                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph7Neviazana, VyrObj.Katalog.CenaBezDph7)
-                Case eAkaCenaTyp.Cena8
-                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph8Neviazana, VyrObj.Katalog.CenaBezDph8)
+                Case eAkaCenaTyp.Cena_1
+                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph1, VyrObj.Katalog.CenaBezDph1)
+                Case eAkaCenaTyp.Cena_2
+                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph2, VyrObj.Katalog.CenaBezDph2)
+                Case eAkaCenaTyp.Cena_3
+                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph3, VyrObj.Katalog.CenaBezDph3)
+                Case eAkaCenaTyp.Cena_4
+                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph4, VyrObj.Katalog.CenaBezDph4)
+                Case eAkaCenaTyp.Cena_5
+                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph5, VyrObj.Katalog.CenaBezDph5)
+                Case eAkaCenaTyp.Cena_6
+                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph6, VyrObj.Katalog.CenaBezDph6)
+                Case eAkaCenaTyp.Cena_7
+                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph7, VyrObj.Katalog.CenaBezDph7)
+                Case eAkaCenaTyp.Cena_8
+                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaBezDph8, VyrObj.Katalog.CenaBezDph8)
                 Case eAkaCenaTyp.Zadana
                     ' The unit price is the order value divided by the quantity. Example: value
                     ' 500 and Prijem 4 give 125.
                     Pol.CenaBezDph = pVyrobnyPrikaz.Hodnota / ojVPPol.Prijem
-                Case eAkaCenaTyp.cenaNakupu
-                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaNakupBezDphNeviazana, VyrObj.Katalog.CenaNakupBezDph)
-                Case eAkaCenaTyp.Evidencna
+                Case eAkaCenaTyp.Nákupná
+                    Pol.CenaBezDph = If(VyrObj.Sklad.Neviazany, VyrObj.CenaNakupBezDph, VyrObj.Katalog.CenaNakupBezDph)
+                Case eAkaCenaTyp.Skladová
                     Pol.CenaBezDph = VyrObj.Katalog.CenaPriem
                 Case Else
                     Pol.CenaBezDph = pVyrobnyPrikaz.Hodnota / ojVPPol.Prijem
@@ -1138,7 +1138,7 @@ Public Class Vyroba
             ' run.
             If objPOL.MnozstvoOPF <= 0 Then Continue For
 
-            If objPOL.SkladKarta?.Typ = Data.eTypKarty.Produkt Then
+            If objPOL.SkladKarta?.Typ = Data.eTypKarty.Výrobok Then
                 lOK = GenerujVP(objPOL.SkladKarta, objPOL.MnozstvoOPF, objednavka, typ, objPOL.DatumExpedicie, objPOL, Nothing)
                 If lOK = False Then Exit For
             End If
@@ -1262,7 +1262,7 @@ Public Class Vyroba
         For Each objPOL As tPolOPF In (From x In objednavka.Polozky.OfType(Of tPolOPF)() Order By x.PoradieRiadku)
             If objPOL.MnozstvoOPF <= 0 Then Continue For
 
-            If objPOL.SkladKarta?.Typ = Data.eTypKarty.Produkt Then
+            If objPOL.SkladKarta?.Typ = Data.eTypKarty.Výrobok Then
                 ' A Renvinia serial number that does not start with D or Z keeps the whole line
                 ' quantity in one order.
                 If rozbijat AndAlso PouzitZadaneMnozstvo(objPOL) Then
