@@ -34,6 +34,13 @@ Partial Public Class FiscalEcoSun
         <Description("Emulátor")>
         <OrderByValue(1)>
         Emulator = 99
+        ' s16g002t: other-version device kinds 002's ShopPredajKVydaniu5c names (QR rows accepted without a check)
+        <System.ComponentModel.Browsable(False)> HC200v = 7
+        <System.ComponentModel.Browsable(False)> B3c = 8
+        <System.ComponentModel.Browsable(False)> HC200v_HCTjedna = 9
+        <System.ComponentModel.Browsable(False)> Obvofen = 10
+        <System.ComponentModel.Browsable(False)> Hybrid = 11
+        <System.ComponentModel.Browsable(False)> Hybrid2 = 12
     End Enum
 
     Public Enum eEmulatorRezim

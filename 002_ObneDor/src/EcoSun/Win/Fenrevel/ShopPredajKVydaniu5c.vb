@@ -112,9 +112,9 @@ Public Class ShopPredajKVydaniu5c
     Private ReadOnly Property Celkom As Decimal
         Get
             Select Case Paragon.TypHlavicky
-                Case Data.tParagon.eTypHlavicky.Pokladna
+                Case Data.tParagon.eTypHlavicky.Normalna
                     Return Fiscal.ParagonPlatidlaCelkom()
-                Case Data.tParagon.eTypHlavicky.UhradaFaMultiPlatidla
+                Case Data.tParagon.eTypHlavicky.UhradaFaktury
                     Return Fiscal.ParagonUhradaFaMultiPlatidlaCelkom()
                 Case Else
                     Return 0
@@ -125,9 +125,9 @@ Public Class ShopPredajKVydaniu5c
     Private ReadOnly Property CelkomZostava As Decimal
         Get
             Select Case Paragon.TypHlavicky
-                Case Data.tParagon.eTypHlavicky.Pokladna
+                Case Data.tParagon.eTypHlavicky.Normalna
                     Return Fiscal.ParagonPlatidlaZostava()
-                Case Data.tParagon.eTypHlavicky.UhradaFaMultiPlatidla
+                Case Data.tParagon.eTypHlavicky.UhradaFaktury
                     Return Fiscal.ParagonUhradaFaMultiPlatidlaZostava()
                 Case Else
                     Return 0
@@ -138,9 +138,9 @@ Public Class ShopPredajKVydaniu5c
     Private ReadOnly Property Vydat As Decimal
         Get
             Select Case Paragon.TypHlavicky
-                Case Data.tParagon.eTypHlavicky.Pokladna
+                Case Data.tParagon.eTypHlavicky.Normalna
                     Return Fiscal.ParagonPlatidlaVydat()
-                Case Data.tParagon.eTypHlavicky.UhradaFaMultiPlatidla
+                Case Data.tParagon.eTypHlavicky.UhradaFaktury
                     Return Fiscal.ParagonUhradaFaMultiPlatidlaVydat()
                 Case Else
                     Return 0
@@ -151,9 +151,9 @@ Public Class ShopPredajKVydaniu5c
     Private ReadOnly Property Zaokruhlenie As Decimal
         Get
             Select Case Paragon.TypHlavicky
-                Case Data.tParagon.eTypHlavicky.Pokladna
+                Case Data.tParagon.eTypHlavicky.Normalna
                     Return Fiscal.ParagonPlatidlaZaokruhlenie()
-                Case Data.tParagon.eTypHlavicky.UhradaFaMultiPlatidla
+                Case Data.tParagon.eTypHlavicky.UhradaFaktury
                     Return Fiscal.ParagonUhradaFaMultiPlatidlaZaokruhlenie()
                 Case Else
                     Return 0
@@ -179,13 +179,13 @@ Public Class ShopPredajKVydaniu5c
         RezimOkna = pRezimOkna
 
         Select Case Paragon.TypHlavicky
-            Case Data.tParagon.eTypHlavicky.Pokladna
+            Case Data.tParagon.eTypHlavicky.Normalna
                 If RezimOkna = eRezimOkna.LenZmenitData Then
                     Fiscal.ParagonZahodit()
                     Fiscal.ParagonVytvorit()
                 End If
                 Fiscal.ParagonPlatidlaInicializacia(Paragon.Celkom)
-            Case Data.tParagon.eTypHlavicky.UhradaFaMultiPlatidla
+            Case Data.tParagon.eTypHlavicky.UhradaFaktury
                 If RezimOkna = eRezimOkna.LenZmenitData Then
                     Fiscal.ParagonUhradaFaMultiZahodit()
                     Fiscal.ParagonUhradaFaMultiVytvorit()
@@ -319,7 +319,7 @@ Public Class ShopPredajKVydaniu5c
                 ' Only incoming cash is rounded to five cents, and only into Ciastka5c, which the
                 ' grid shows. Ciastka and the fiscal call keep the typed amount. Change (Vydaj) is
                 ' never rounded here.
-                ciastka5c = If(pDruhPlatby = Data.tPlatba.eDruhPlatby.Prijem, Matematicke.RoundNaPatCentov(pCiastka), pCiastka)
+                ciastka5c = If(pDruhPlatby = Data.tPlatba.eDruhPlatby.Normalna, Matematicke.RoundNaPatCentov(pCiastka), pCiastka)
                 platidlo = Fiscal.VratPlatidloHotovost(Paragon.Uow)
                 If platidlo Is Nothing Then Info.Vystraha("V číselníku druhov platieb musí byť definovaný jeden druh HOTOVOSŤ!")
             Case eDruhPlatidla.CentoveVyrovnanie
@@ -358,7 +358,7 @@ Public Class ShopPredajKVydaniu5c
         stlacenieOk = PlatbaPridatFiscal(pDruhPlatidla, pDruhPlatby, pCiastka)
         ' A row is added when the fiscal layer accepts it. Change (Vydaj) rows are added even if
         ' it refuses, and so is a zero cash payment.
-        If stlacenieOk = True OrElse pDruhPlatby = Data.tPlatba.eDruhPlatby.Vydaj OrElse (pDruhPlatidla = eDruhPlatidla.Hotovost AndAlso pCiastka = 0) Then
+        If stlacenieOk = True OrElse pDruhPlatby = Data.tPlatba.eDruhPlatby.Vydavok OrElse (pDruhPlatidla = eDruhPlatidla.Hotovost AndAlso pCiastka = 0) Then
             Platba = New Data.tPlatba(Paragon.Uow)
             ' Poradie is 1-based and gap-free. PlatbaVymazatCore renumbers after every removal to
             ' keep it that way.
@@ -383,10 +383,10 @@ Public Class ShopPredajKVydaniu5c
 
     Private Function PlatbaPridatFiscal(ByVal pDruhPlatidla As eDruhPlatidla, ByVal pDruhPlatby As Data.tPlatba.eDruhPlatby, ByVal pCiastka As Decimal) As Boolean
         Select Case Paragon.TypHlavicky
-            Case Data.tParagon.eTypHlavicky.Pokladna
+            Case Data.tParagon.eTypHlavicky.Normalna
                 Select Case pDruhPlatidla
                     Case eDruhPlatidla.Hotovost
-                        If pDruhPlatby = Data.tPlatba.eDruhPlatby.Prijem Then
+                        If pDruhPlatby = Data.tPlatba.eDruhPlatby.Normalna Then
                             PlatbaPridatFiscal = Fiscal.ParagonPlatidlaPridatHotovost(pCiastka)
                         Else
                             PlatbaPridatFiscal = Fiscal.ParagonPlatidlaPridatVydavok(pCiastka)
@@ -401,10 +401,10 @@ Public Class ShopPredajKVydaniu5c
                     Case eDruhPlatidla.CentoveVyrovnanie : PlatbaPridatFiscal = True
                     Case Else : Throw New Exception($"Nerozpoznaný druh platidla {EnumHelper.GetDescription(pDruhPlatidla)} pri pridávaní platby bločku")
                 End Select
-            Case Data.tParagon.eTypHlavicky.UhradaFaMultiPlatidla
+            Case Data.tParagon.eTypHlavicky.UhradaFaktury
                 Select Case pDruhPlatidla
                     Case eDruhPlatidla.Hotovost
-                        If pDruhPlatby = Data.tPlatba.eDruhPlatby.Prijem Then
+                        If pDruhPlatby = Data.tPlatba.eDruhPlatby.Normalna Then
                             PlatbaPridatFiscal = Fiscal.ParagonUhradaFaMultiPlatidlaPridatHotovost(pCiastka)
                         Else
                             PlatbaPridatFiscal = Fiscal.ParagonUhradaFaMultiPlatidlaPridatVydavok(pCiastka)
@@ -510,11 +510,11 @@ Public Class ShopPredajKVydaniu5c
         UzBoloPlatbyFinalizuj = True
 
         If Paragon.Celkom >= 0 Then
-            If Vydat > 0 Then PlatbaPridat(eDruhPlatidla.Hotovost, Data.tPlatba.eDruhPlatby.Vydaj, -Vydat)
-            If Zaokruhlenie <> 0 Then PlatbaPridat(eDruhPlatidla.CentoveVyrovnanie, Data.tPlatba.eDruhPlatby.Prijem, Zaokruhlenie)
+            If Vydat > 0 Then PlatbaPridat(eDruhPlatidla.Hotovost, Data.tPlatba.eDruhPlatby.Vydavok, -Vydat)
+            If Zaokruhlenie <> 0 Then PlatbaPridat(eDruhPlatidla.CentoveVyrovnanie, Data.tPlatba.eDruhPlatby.Normalna, Zaokruhlenie)
         Else
-            If Vydat < 0 Then PlatbaPridat(eDruhPlatidla.Hotovost, Data.tPlatba.eDruhPlatby.Vydaj, -Vydat)
-            If Zaokruhlenie <> 0 Then PlatbaPridat(eDruhPlatidla.CentoveVyrovnanie, Data.tPlatba.eDruhPlatby.Prijem, Zaokruhlenie)
+            If Vydat < 0 Then PlatbaPridat(eDruhPlatidla.Hotovost, Data.tPlatba.eDruhPlatby.Vydavok, -Vydat)
+            If Zaokruhlenie <> 0 Then PlatbaPridat(eDruhPlatidla.CentoveVyrovnanie, Data.tPlatba.eDruhPlatby.Normalna, Zaokruhlenie)
         End If
 
     End Sub
@@ -725,14 +725,14 @@ Public Class ShopPredajKVydaniu5c
     End Sub
 
     Private Sub cmdHotovost_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdHotovost.Click
-        PlatbaPridat(eDruhPlatidla.Hotovost, Data.tPlatba.eDruhPlatby.Prijem, CDec(bSpinEditPlatba.EditValue))
+        PlatbaPridat(eDruhPlatidla.Hotovost, Data.tPlatba.eDruhPlatby.Normalna, CDec(bSpinEditPlatba.EditValue))
     End Sub
 
     Private Sub cmdPlatobnaKarta_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdPlatobnaKarta.Click
         If ADE.AktualnyUzivatel.Pristup("SHOP_PlatidloKarta") <> ePristup.Povoleny Then
             Info.Zakaz("Nemáte oprávnenie pre použitie platidla typu platobná karta!")
         Else
-            PlatbaPridat(eDruhPlatidla.PlatobnaKarta, Data.tPlatba.eDruhPlatby.Prijem, CDec(bSpinEditPlatba.EditValue))
+            PlatbaPridat(eDruhPlatidla.PlatobnaKarta, Data.tPlatba.eDruhPlatby.Normalna, CDec(bSpinEditPlatba.EditValue))
         End If
     End Sub
 
@@ -740,7 +740,7 @@ Public Class ShopPredajKVydaniu5c
         If ADE.AktualnyUzivatel.Pristup("SHOP_PlatidloGastro") <> ePristup.Povoleny Then
             Info.Zakaz("Nemáte oprávnenie pre použitie platidla typu gastro lístok!")
         Else
-            PlatbaPridat(eDruhPlatidla.GastroListok, Data.tPlatba.eDruhPlatby.Prijem, CDec(bSpinEditPlatba.EditValue))
+            PlatbaPridat(eDruhPlatidla.GastroListok, Data.tPlatba.eDruhPlatby.Normalna, CDec(bSpinEditPlatba.EditValue))
         End If
     End Sub
 
@@ -748,7 +748,7 @@ Public Class ShopPredajKVydaniu5c
         If ADE.AktualnyUzivatel.Pristup("SHOP_PlatidloPoukazka") <> ePristup.Povoleny Then
             Info.Zakaz("Nemáte oprávnenie pre použitie platidla typu poukážka!")
         Else
-            PlatbaPridat(eDruhPlatidla.Poukazka, Data.tPlatba.eDruhPlatby.Prijem, CDec(bSpinEditPlatba.EditValue))
+            PlatbaPridat(eDruhPlatidla.Poukazka, Data.tPlatba.eDruhPlatby.Normalna, CDec(bSpinEditPlatba.EditValue))
         End If
     End Sub
 
@@ -756,7 +756,7 @@ Public Class ShopPredajKVydaniu5c
         If ADE.AktualnyUzivatel.Pristup("SHOP_PlatidloKupon") <> ePristup.Povoleny Then
             Info.Zakaz("Nemáte oprávnenie pre použitie platidla typu kupón!")
         Else
-            PlatbaPridat(eDruhPlatidla.Kupon, Data.tPlatba.eDruhPlatby.Prijem, CDec(bSpinEditPlatba.EditValue))
+            PlatbaPridat(eDruhPlatidla.Kupon, Data.tPlatba.eDruhPlatby.Normalna, CDec(bSpinEditPlatba.EditValue))
         End If
     End Sub
 
@@ -770,7 +770,7 @@ Public Class ShopPredajKVydaniu5c
             Exit Sub
         End If
 
-        PlatbaPridat(eDruhPlatidla.QrKod, Data.tPlatba.eDruhPlatby.Prijem, CDec(bSpinEditPlatba.EditValue))
+        PlatbaPridat(eDruhPlatidla.QrKod, Data.tPlatba.eDruhPlatby.Normalna, CDec(bSpinEditPlatba.EditValue))
     End Sub
 
     Private Sub TerminalInicializacia()
@@ -782,7 +782,7 @@ Public Class ShopPredajKVydaniu5c
         If RezimOkna = eRezimOkna.UzatvoritBlocek Then
             Select Case ADE.Nastavenia.PocitacShop.TerminalTyp
                 Case Data.FiscalEcoSun.eTypTerminal.Axa : Terminal = New Data.PlatobnyTerminalAXA(ADE, ADE.Nastavenia.PocitacShop.TerminalAxaLanServer, ADE.Nastavenia.PocitacShop.TerminalAxaLanPort, ADE.Nastavenia.PocitacShop.TerminalAxaAplikaciaID, ADE.Nastavenia.PocitacShop.TerminalAxaPosID, ADE.Nastavenia.PocitacShop.TerminalAxaDebug)
-                Case Data.FiscalEcoSun.eTypTerminal.Zeton : Terminal = New Data.PlatobnyTerminalSonet(ADE)
+                Case Data.FiscalEcoSun.eTypTerminal.SonetECR2 : Terminal = New Data.PlatobnyTerminalSonet(ADE)
                 Case Else : Terminal = Nothing
             End Select
         End If
@@ -797,7 +797,7 @@ Public Class ShopPredajKVydaniu5c
 
         ' For Zeton the Test also runs after a failed Inicializacia. If it fails, Terminal is
         ' dropped, and TerminalovePlatby then treats card payments as needing no terminal.
-        If ADE.Nastavenia.PocitacShop.TerminalTyp = Data.FiscalEcoSun.eTypTerminal.Zeton Then
+        If ADE.Nastavenia.PocitacShop.TerminalTyp = Data.FiscalEcoSun.eTypTerminal.SonetECR2 Then
             If Terminal.Test() = False Then
                 Terminal = Nothing
                 TerminalSaPodariloInicializovat = False
@@ -941,7 +941,7 @@ Public Class ShopPredajKVydaniu5c
             Case FiscalEcoSun.eTypFiscal.Hybrid, FiscalEcoSun.eTypFiscal.Hybrid2
                 b = True
 
-            Case FiscalEcoSun.eTypFiscal.EcoSun_EchoTerminal
+            Case FiscalEcoSun.eTypFiscal.TaxIS
                 b = SpracujQrPlatbuTaxis(sumaPlatbyQrKodom)
 
             Case Else
