@@ -24,6 +24,15 @@ Namespace EcoSun.Win.Fenrevel
             Text = If(zrusit, "Zrušenie korekcie výroby", "Generovanie korekcie výroby")
         End Sub
 
+        ''' <summary>
+        ''' The production-correction document types ("...-KorVyr") and their common code part; FormZapocetSpolocne leaves
+        ''' their saldo out of offsets (with Quatavia). Empty code and list when none is defined.
+        ''' </summary>
+        Public Shared Function DajTypyDokladov02(uow As UnitOfWorkEcoSun) As Tuple(Of String, List(Of tDokladTyp))
+            Dim typy As List(Of tDokladTyp) = New DevExpress.Xpo.XPQuery(Of tDokladTyp)(uow).Where(Function(t) t.Kod.EndsWith("-KorVyr")).ToList
+            Return Tuple.Create(If(typy.Count > 0, "KorVyr", String.Empty), typy)
+        End Function
+
         Private Sub FormKorekciaVyroby_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
             If Not vZrusit OrElse DialogResult <> DialogResult.OK Then Return
             Dim korekcia As tDokladPI = TryCast(GridPanel?.FocusedObject, tDokladPI)
