@@ -416,10 +416,10 @@ Partial Public Class uPanelGridOVPFD
                 Dim Align As New XPCollectionSun(oUnitOfWork, GetType(tDokladPE))
 
                 qOasisFaDlPE.ForEach(Sub(x)
-                                         Dim cislo As String = x.CisloCele
+                                         Dim cislo As String = x.CisloOBJ
                                          ' A line with zero ordered uses CenaBezDphLF instead of
                                          ' CenaBezDph. Average throws on an order with no lines.
-                                         Dim PriemCenaObj As Decimal = CType(x, tDokladFenrevelShop).PolozkyDokladuOasis.Average(Function(y) If(y.Objednane <> 0, y.CenaBezDph, y.CenaBezDphLF))
+                                         Dim PriemCenaObj As Decimal = x.Polozky.Cast(Of tPolOPF).Average(Function(y) If(y.Objednane <> 0, y.CenaBezDph, y.CenaBezDphLF))
 
                                          ' The percentage is looked up in the partner's percent
                                          ' group as of PlatnostneDatum.
