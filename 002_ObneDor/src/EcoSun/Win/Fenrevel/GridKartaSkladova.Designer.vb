@@ -292,7 +292,7 @@ Partial Class GridKartaSkladova
         Me.UPanelGridKarta.filteringUIContext = Nothing
         Me.UPanelGridKarta.FormatColumnsDict = Nothing
         Me.UPanelGridKarta.GridID = Nothing
-        Me.UPanelGridKarta.GridStatusBar = Global.ObneDor.Fw.Win.eBarIndex.Jeden
+        Me.UPanelGridKarta.GridStatusBar = Global.ObneDor.Fw.Win.eGridStatusBar.Riadky
         Me.UPanelGridKarta.Hladanie = Nothing
         Me.UPanelGridKarta.IsLinqDatasource = False
         Me.UPanelGridKarta.jePrezeraciMod = False

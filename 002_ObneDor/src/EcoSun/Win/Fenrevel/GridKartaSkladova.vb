@@ -159,7 +159,7 @@ Public Class GridKartaSkladova
     Private Sub NastavCentralnySklad()
         ' Runs only with the AZ flag and for a normally opened form; in every other case the
         ' warehouse selection is left as it is.
-        If Not AplikaciaDataEcoSun.SpolocneAppDataEcoSun.AZ OrElse Not RezimFormu = GridRezimFormulara.OtvoreneNormalne Then
+        If Not AplikaciaDataEcoSun.SpolocneAppDataEcoSun.AZ OrElse Not RezimFormu = eFormRezim.Nedefinovany Then
             Return
         End If
         Dim lPartnersklad = TryCast(uow.PomocnyObjekt, CenyNaKarte)

@@ -26,7 +26,7 @@ Public Class NakupyKartaPanel
 
         Dim objSklad As tKartaStavNakup = TryCast(UPanelGridNakupy.GridView.GetRow(e.RowHandle), tKartaStavNakup)
         If IsNothing(objSklad) Then Return
-        If objSklad.DruhPovodu = eDruhPovoduNakupu.PrijemNaZaklade OrElse objSklad.DruhPovodu = eDruhPovoduNakupu.PrijemBezPovodu Then
+        If objSklad.DruhPovodu = eDruhPovoduNakupu.Nakup OrElse objSklad.DruhPovodu = eDruhPovoduNakupu.InyPrijem Then
             e.Appearance.ForeColor = Konstanty.ColorPrijmu
         End If
     End Sub
