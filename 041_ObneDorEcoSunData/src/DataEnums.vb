@@ -552,6 +552,10 @@ Public Enum eCenoveHladiny
     <Browsable(False)> <Description("Ostatná nákupná cena")> OstatnaNakupna = 9
     ' s15g002q: the other version's average price as a markup source (002 EditPredajneCeny reads the catalogue's CenaPriem12)
     <Browsable(False)> <Description("Priemerná cena")> Priemerna = 67
+    ' s16g002s: levels 002's EditMJPV never offers for a unit's price (the other version's unused, by-registration-number and formula levels)
+    <Browsable(False)> <Description("Nepoužitá")> Nepouzita = 68
+    <Browsable(False)> <Description("Podľa IČO")> Podla_reg_ico = 69
+    <Browsable(False)> <Description("Pre program formuly")> PreProgramFormuly = 70
 End Enum
 
 Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu

@@ -1238,6 +1238,8 @@ Public Enum eTypMJ
     <System.ComponentModel.Browsable(False)> PrevodVyrMJNaPrijmMJ = 17
     ' s15g002q: the other version's decimal-row unit (002 EditPolVIPozicieSarze keeps its counter quantity read-only)
     <System.ComponentModel.Browsable(False)> Radadecimalna = 18
+    ' s16g002s: the other version's unit with its own package EAN (002 EditMJPV enables the package-EAN editor for it)
+    <System.ComponentModel.Browsable(False)> Preparek = 19
 End Enum
 
 Public Enum eTypMJPV

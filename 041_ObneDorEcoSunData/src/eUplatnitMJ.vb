@@ -7,5 +7,7 @@ Public Enum eUplatnitMJ
     PríjemVýdaj
     Príjem
     Výdaj
+    ' s16g002s: the other version's "applied as a group" (002 EditMJPV sets it on an inseparable-packaging unit)
+    <ComponentModel.Browsable(False)> AkoSkupina = 3
 
 End Enum

@@ -55,10 +55,10 @@ Public Class EditMJPV
         ' Each radio item's value must match its position. SetCeny compares SelectedIndex with
         ' CInt of these enum values, so reordering the items or the enum breaks the visibility
         ' switch.
-        CType(BRadioGroupCeny.Properties.Items(0), DevExpress.XtraEditors.Controls.RadioGroupItem).Value = Data.eVypocetCenyMJPV.PevnaCena
-        CType(BRadioGroupCeny.Properties.Items(1), DevExpress.XtraEditors.Controls.RadioGroupItem).Value = Data.eVypocetCenyMJPV.Prirazka
-        CType(BRadioGroupCeny.Properties.Items(2), DevExpress.XtraEditors.Controls.RadioGroupItem).Value = Data.eVypocetCenyMJPV.Cena
-        CType(BRadioGroupCeny.Properties.Items(3), DevExpress.XtraEditors.Controls.RadioGroupItem).Value = Data.eVypocetCenyMJPV.Hladina
+        CType(BRadioGroupCeny.Properties.Items(0), DevExpress.XtraEditors.Controls.RadioGroupItem).Value = Data.eVypocetCenyMJPV.Prepočet
+        CType(BRadioGroupCeny.Properties.Items(1), DevExpress.XtraEditors.Controls.RadioGroupItem).Value = Data.eVypocetCenyMJPV.PrepočetKoeficient
+        CType(BRadioGroupCeny.Properties.Items(2), DevExpress.XtraEditors.Controls.RadioGroupItem).Value = Data.eVypocetCenyMJPV.PevnáCena
+        CType(BRadioGroupCeny.Properties.Items(3), DevExpress.XtraEditors.Controls.RadioGroupItem).Value = Data.eVypocetCenyMJPV.CenováHladina
         ' Bound only after the item values are assigned, so the stored VypocetCeny maps onto the
         ' matching item.
         BRadioGroupCeny.DataBindings.Add(New Binding("EditValue", EditCollection, "VypocetCeny", True))
@@ -122,22 +122,22 @@ Public Class EditMJPV
         BindingContext.Item(EditCollection).EndCurrentEdit()
         BRadioGroupCeny.Enabled = False
         BButtonEditEANBalenia.Enabled = (EditObjectMJPV.Typ = Data.eTypMJ.Preparek)
-        BSearchLookUpEditObal.Enabled = (EditObjectMJPV.Typ = Data.eTypMJ.Balenie) Or (EditObjectMJPV.Typ = Data.eTypMJ.Kombinacia)
-        layZadavatObeMJ.ContentVisible = EditObjectMJPV.Typ = Data.eTypMJ.Jednotka
+        BSearchLookUpEditObal.Enabled = (EditObjectMJPV.Typ = Data.eTypMJ.Balenie) Or (EditObjectMJPV.Typ = Data.eTypMJ.ObalNeoddeliteľný)
+        layZadavatObeMJ.ContentVisible = EditObjectMJPV.Typ = Data.eTypMJ.MJ
         ' Only Jednotka and Preparek may choose how the price is derived. Every other type is
         ' forced to index 0, PevnaCena.
-        If EditObjectMJPV.Typ = Data.eTypMJ.Jednotka Or EditObjectMJPV.Typ = Data.eTypMJ.Preparek Then
+        If EditObjectMJPV.Typ = Data.eTypMJ.MJ Or EditObjectMJPV.Typ = Data.eTypMJ.Preparek Then
             BRadioGroupCeny.Enabled = True
         Else
             BRadioGroupCeny.SelectedIndex = 0
         End If
         NastavReferencneMJ()
-        Dim isKombinacia As Boolean = EditObjectMJPV.Typ = Data.eTypMJ.Kombinacia
+        Dim isKombinacia As Boolean = EditObjectMJPV.Typ = Data.eTypMJ.ObalNeoddeliteľný
         ' A Kombinacia is always a 1:1 multiply on the catalogue's unit, applied as a group. The
         ' Konstanta check skips the rewrite once it already holds.
         If isKombinacia AndAlso EditObjectMJPV.Konstanta <> Decimal.One Then
             EditObjectMJPV.ReferencnaMJ = EditObjectMJPV.Katalog.MJ
-            EditObjectMJPV.Funkcia = Data.eFunkciaMJ.Nasobit
+            EditObjectMJPV.Funkcia = Data.eFunkciaMJ.Krát
             EditObjectMJPV.Konstanta = Decimal.One
             EditObjectMJPV.UplatnitNa = Data.eUplatnitMJ.AkoSkupina
         End If
@@ -178,19 +178,19 @@ Public Class EditMJPV
         ' A SelectedIndex matching no enum value, such as -1, falls through and leaves the current
         ' visibility unchanged.
         Select Case BRadioGroupCeny.SelectedIndex
-            Case CInt(Data.eVypocetCenyMJPV.PevnaCena)
+            Case CInt(Data.eVypocetCenyMJPV.Prepočet)
                 NastavViditelnostPrirazka(False)
                 NastavViditelnostCeny(False)
                 NastavViditelnostHladina(False)
-            Case CInt(Data.eVypocetCenyMJPV.Prirazka)
+            Case CInt(Data.eVypocetCenyMJPV.PrepočetKoeficient)
                 NastavViditelnostPrirazka(True)
                 NastavViditelnostCeny(False)
                 NastavViditelnostHladina(False)
-            Case CInt(Data.eVypocetCenyMJPV.Cena)
+            Case CInt(Data.eVypocetCenyMJPV.PevnáCena)
                 NastavViditelnostPrirazka(False)
                 NastavViditelnostCeny(True)
                 NastavViditelnostHladina(False)
-            Case CInt(Data.eVypocetCenyMJPV.Hladina)
+            Case CInt(Data.eVypocetCenyMJPV.CenováHladina)
                 NastavViditelnostPrirazka(False)
                 NastavViditelnostCeny(False)
                 NastavViditelnostHladina(True)
@@ -263,7 +263,7 @@ Public Class EditMJPV
         BindingContext.Item(EditCollection).EndCurrentEdit()
         ' Only for Kombinacia, where the unit follows the packaging item's unit. Clearing Obal
         ' leaves MJ unchanged.
-        If EditObjectMJPV.Typ = Data.eTypMJ.Kombinacia Then
+        If EditObjectMJPV.Typ = Data.eTypMJ.ObalNeoddeliteľný Then
             If EditObjectMJPV.Obal IsNot Nothing Then
                 EditObjectMJPV.MJ = EditObjectMJPV.Obal.MJ
             End If
@@ -271,45 +271,45 @@ Public Class EditMJPV
     End Sub
     Private Sub OdstranNepouzivaneCeny(pPrvok As Fw.Win.bImageComboBoxEdit)
         ' Price levels whose global Charakter is Nepouzity are removed so they cannot be chosen.
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny1 <> Data.eCharakterCeny.Nepouzity Then
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny1 <> Data.eCharakterCeny.Nepoužívať Then
         Else
-            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena1)
+            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena_1)
         End If
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny2 <> Data.eCharakterCeny.Nepouzity Then
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny2 <> Data.eCharakterCeny.Nepoužívať Then
         Else
-            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena2)
+            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena_2)
         End If
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny3 <> Data.eCharakterCeny.Nepouzity Then
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny3 <> Data.eCharakterCeny.Nepoužívať Then
         Else
-            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena3)
+            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena_3)
         End If
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny4 <> Data.eCharakterCeny.Nepouzity Then
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny4 <> Data.eCharakterCeny.Nepoužívať Then
         Else
-            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena4)
+            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena_4)
         End If
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny5 <> Data.eCharakterCeny.Nepouzity Then
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny5 <> Data.eCharakterCeny.Nepoužívať Then
         Else
-            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena5)
+            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena_5)
         End If
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny6 <> Data.eCharakterCeny.Nepouzity Then
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny6 <> Data.eCharakterCeny.Nepoužívať Then
         Else
-            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena6)
+            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena_6)
         End If
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny7 <> Data.eCharakterCeny.Nepouzity Then
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny7 <> Data.eCharakterCeny.Nepoužívať Then
         Else
-            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena7)
+            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena_7)
         End If
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny8 <> Data.eCharakterCeny.Nepouzity Then
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny8 <> Data.eCharakterCeny.Nepoužívať Then
         Else
-            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena8)
+            pPrvok.OdstranItem(Data.eCenoveHladiny.Cena_8)
         End If
 
         ' These levels are never offered here, whatever the settings.
         pPrvok.OdstranItem(Data.eCenoveHladiny.Nepouzita)
-        pPrvok.OdstranItem(Data.eCenoveHladiny.Nulta)
+        pPrvok.OdstranItem(Data.eCenoveHladiny.Žiadna_cena)
         pPrvok.OdstranItem(Data.eCenoveHladiny.Podla_reg_ico)
         pPrvok.OdstranItem(Data.eCenoveHladiny.PreProgramFormuly)
-        pPrvok.OdstranItem(Data.eCenoveHladiny.NakupnaCena)
+        pPrvok.OdstranItem(Data.eCenoveHladiny.Nákupná_cena)
 
     End Sub
 
