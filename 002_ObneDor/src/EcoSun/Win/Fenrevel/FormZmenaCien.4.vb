@@ -51,7 +51,7 @@ Partial Public Class FormZmenaCien
         Dim i As Integer = 1
 
         Dim g As tNastaveniaOasisGlobal = uPanel.Uow.AplikaciaData.Nastavenia.GlobalOasis
-        AktualizujProgress("Aktualizácia prirážok", "", pocet.ToString, -1, True, False)
+        AplikaciaWin.AktualizujProgress("Aktualizácia prirážok", "", pocet.ToString, -1, True, False)
 
         For Each oid As Guid In data
             Dim k As tKatalog = uPanel.Uow.FindObjectByOid(Of tKatalog)(oid, False)
@@ -69,7 +69,7 @@ Partial Public Class FormZmenaCien
                 Exit For
             End If
 
-            AktualizujProgress($"{i}/{pocet} Aktualizujem prirážku pre {k.CisloNazov}", "", "", i, True, False)
+            AplikaciaWin.AktualizujProgress($"{i}/{pocet} Aktualizujem prirážku pre {k.CisloNazov}", "", "", i, True, False)
 
             ' Raised only while the group markups are copied and recalculated, and cleared after
             ' each item.
@@ -119,7 +119,7 @@ Partial Public Class FormZmenaCien
             ' Saves every 1000 processed items to keep the unit of work small; the rest is saved
             ' after the loop.
             If i Mod 1000 = 0 Then
-                AktualizujProgress("Priebežne ukladám aktualizované...", "", "", i, True, False)
+                AplikaciaWin.AktualizujProgress("Priebežne ukladám aktualizované...", "", "", i, True, False)
                 uPanel.Uow.CommitChanges()
 
             End If
@@ -128,10 +128,10 @@ Partial Public Class FormZmenaCien
         Next
 
         ' Puts progress at 90% during the final save, e.g. 5000 records give position 4500.
-        AktualizujProgress("Ukladám aktualizované...", "", "", pocet * 0.9, False, False)
+        AplikaciaWin.AktualizujProgress("Ukladám aktualizované...", "", "", pocet * 0.9, False, False)
         uPanel.Uow.CommitChanges()
 
-        AktualizujProgress("", "", "", -3, False, False)
+        AplikaciaWin.AktualizujProgress("", "", "", -3, False, False)
 
     End Sub
 #End Region
@@ -168,7 +168,7 @@ Partial Public Class FormZmenaCien
 
         Dim g As tNastaveniaOasisGlobal = uPanel.Uow.AplikaciaData.Nastavenia.GlobalOasis
 
-        AktualizujProgress("Aktualizácia prirážok", "", pocet.ToString, -1, True, False)
+        AplikaciaWin.AktualizujProgress("Aktualizácia prirážok", "", pocet.ToString, -1, True, False)
 
         For Each oid As Guid In data
             Dim k As tKarta = uPanel.Uow.FindObjectByOid(Of tKarta)(oid, False)
@@ -178,7 +178,7 @@ Partial Public Class FormZmenaCien
                 Exit For
             End If
 
-            AktualizujProgress($"{i}/{pocet} Aktualizujem prirážku pre {k.KatalogCisloNazov}", "", "", i, False, False)
+            AplikaciaWin.AktualizujProgress($"{i}/{pocet} Aktualizujem prirážku pre {k.KatalogCisloNazov}", "", "", i, False, False)
 
             For Each hladina As Integer In hladiny
                 k.NemenitCenyPodlaImportPrirazky = True
@@ -205,17 +205,17 @@ Partial Public Class FormZmenaCien
             Next
 
             If i Mod 1000 = 0 Then
-                AktualizujProgress("Priebežne ukladám aktualizované...", "", "", i, False, False)
+                AplikaciaWin.AktualizujProgress("Priebežne ukladám aktualizované...", "", "", i, False, False)
                 uPanel.Uow.CommitChanges()
             End If
 
             i += 1
         Next
 
-        AktualizujProgress("Ukladám aktualizované...", "", "", pocet * 0.9, False, False)
+        AplikaciaWin.AktualizujProgress("Ukladám aktualizované...", "", "", pocet * 0.9, False, False)
         uPanel.Uow.CommitChanges()
 
-        AktualizujProgress("", "", "", -3, False, False)
+        AplikaciaWin.AktualizujProgress("", "", "", -3, False, False)
 
     End Sub
 #End Region

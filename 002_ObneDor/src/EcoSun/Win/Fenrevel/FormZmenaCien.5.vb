@@ -186,16 +186,16 @@ Partial Public Class FormZmenaCien
 
                 ' The current purchase prices are copied into the SNeviazana fields before they
                 ' are recalculated, so those fields keep the values from before this change.
-                lKarta.CenaNakupSDphSNeviazana = lKarta.CenaNakupSDphNeviazana
-                lKarta.CenaNakupBezDphSNeviazana = lKarta.CenaNakupBezDphNeviazana
+                lKarta.CenaNakupSDphS = lKarta.CenaNakupSDph
+                lKarta.CenaNakupBezDphS = lKarta.CenaNakupBezDph
                 ' Pri zmene ceny sa nastavuje rovnako CenaNakupBezdPH aj CenaNakupSDPH na zaklade typu zmeny
-                VypocitajCenu_Karta(lKarta, NameOf(lKarta.CenaNakupBezDphNeviazana), _value, _typZmeny, "", $"{CENA_BEZ_DPH}{HladinaPreZakladCeny}{NEV}")
+                VypocitajCenu_Karta(lKarta, NameOf(lKarta.CenaNakupBezDph), _value, _typZmeny, "", $"{CENA_BEZ_DPH}{HladinaPreZakladCeny}{NEV}")
                 ' The with-VAT purchase price is rebuilt from the new net price plus the amount
                 ' DajDphZoZakladu returns for the card's VAT rate with NaDveDesatinneMiesta. It
                 ' therefore follows the net price whatever the change method.
-                lCenaNakupSDph_New = CDec(lKarta.GetMemberValue(NameOf(lKarta.CenaNakupBezDphNeviazana))) + DatoveFunkcieEcosun.DajDphZoZakladu(CDec(lKarta.GetMemberValue(NameOf(lKarta.CenaNakupBezDphNeviazana))), lKarta.DajDphSadzba.Percento, eZaokruhlenie.NaDveDesatinneMiesta)
+                lCenaNakupSDph_New = CDec(lKarta.GetMemberValue(NameOf(lKarta.CenaNakupBezDph))) + DatoveFunkcieEcosun.DajDphZoZakladu(CDec(lKarta.GetMemberValue(NameOf(lKarta.CenaNakupBezDph))), lKarta.DajDphSadzba.Percento, eZaokruhlenie.NaDveDesatinneMiesta)
                 ' Aplikacna logika vypnuta. Preto zapisujeme priamo do propertiesov.
-                lKarta.CenaNakupSDphNeviazana = lCenaNakupSDph_New
+                lKarta.CenaNakupSDph = lCenaNakupSDph_New
                 lKarta.SetMemberValue("PlatnostCenaNakupNeviazana", _dateValue)
                 lKarta.ZapisujCeny(False)
                 lKarta.AplikacnaLogikaVypnuta = False
@@ -281,7 +281,7 @@ Partial Public Class FormZmenaCien
                 Dim lPovolene As Boolean = True
                 ' A result outside the range allowed by JeCenaVPovolenomRozsahu is dropped
                 ' silently. The old price stays and no rounding happens.
-                If Not lKarta.JeCenaVPovolenomRozsahu(aNazovStlpca, lAktualnaCena).Result Then lPovolene = False
+                If Not lKarta.JeCenaVPovolenomRozsahu(aNazovStlpca, lAktualnaCena).Item1 Then lPovolene = False
 
                 If lPovolene Then
                     lKarta.SetMemberValue(aNazovStlpca, lAktualnaCena)
@@ -345,7 +345,7 @@ Partial Public Class FormZmenaCien
                 End If
 
                 Dim lPovolene As Boolean = True
-                If Not lKatalog.JeCenaVPovolenomRozsahu(aNazovStlpca, lAktualnaCena).Result Then lPovolene = False
+                If Not lKatalog.JeCenaVPovolenomRozsahu(aNazovStlpca, lAktualnaCena).Item1 Then lPovolene = False
 
                 If lPovolene Then
                     lKatalog.SetMemberValue(aNazovStlpca, lAktualnaCena)
@@ -561,7 +561,7 @@ Partial Public Class FormZmenaCien
                 End If
 
                 Dim lPovolene As Boolean = True
-                If Not lKarta.JeCenaVPovolenomRozsahu(aNazovStlpca, lAktualnaCena).Result Then lPovolene = False
+                If Not lKarta.JeCenaVPovolenomRozsahu(aNazovStlpca, lAktualnaCena).Item1 Then lPovolene = False
 
                 If lPovolene Then
                     lKarta.SetMemberValue(aNazovStlpca, lAktualnaCena)

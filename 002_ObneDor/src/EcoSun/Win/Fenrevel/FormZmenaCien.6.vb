@@ -99,13 +99,13 @@ Partial Public Class FormZmenaCien
           lKarta.AplikacnaLogikaVypnuta = True
           ' Copies the current purchase prices into the S fields before they are recalculated, so
           ' those fields keep the values from before the change.
-          lKarta.CenaNakupSDphSNeviazana = lKarta.CenaNakupSDphNeviazana
-          lKarta.CenaNakupBezDphSNeviazana = lKarta.CenaNakupBezDphNeviazana
+          lKarta.CenaNakupSDphS = lKarta.CenaNakupSDph
+          lKarta.CenaNakupBezDphS = lKarta.CenaNakupBezDph
           VypocitajCenu_Karta(lKarta, "CenaNakupBezDphNeviazana", _value, _typZmeny, "", cenabezdph)
           ' The price with VAT is the net price plus DajDphZoZakladu of it, at the card's own
           ' DphSadzba, to two decimals.
           aCenaBezDph = CType(lKarta.GetMemberValue("CenaNakupBezDphNeviazana"), Decimal) + Data.DatoveFunkcieEcosun.DajDphZoZakladu(CType(lKarta.GetMemberValue("CenaNakupBezDphNeviazana"), Decimal), lKarta.DajDphSadzba.Percento, Fw.Data.eZaokruhlenie.Na2DesatinneMiesta)
-          lKarta.CenaNakupSDphNeviazana = aCenaBezDph
+          lKarta.CenaNakupSDph = aCenaBezDph
           lKarta.SetMemberValue("PlatnostCenaNakupNeviazana", _dateValue)
           lKarta.ZapisujCeny(False)
           lKarta.AplikacnaLogikaVypnuta = False

@@ -129,7 +129,7 @@ Partial Public Class FormZmenaCien
         If DajVyhovujeZvolenyTypPreZmenuZakladuCeny() Then
             Dim zakladCeny As eCenovaHladina_SCennikom = Me.BImageComboBoxEditNaZakladeCeny.EditValue
 
-            If zakladCeny <> eCenovaHladina_SCennikom.Nies Then
+            If zakladCeny <> eCenovaHladina_SCennikom.Nemeniť_cenovú_hladinu Then
                 Return (True, CInt(zakladCeny))
             End If
         End If
