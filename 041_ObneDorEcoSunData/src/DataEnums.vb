@@ -465,6 +465,8 @@ Public Enum eCharakterCeny
     <System.ComponentModel.Browsable(False)> Fixna = 44
     ' s15g002o: the purchase-price character 002's uPanelGridHistoriaCeny gives price type 9
     <System.ComponentModel.Browsable(False)> NakupnaCena = 45
+    ' s16g002s: the issue-price character 002 GridEtikety recomputes a document price with
+    <System.ComponentModel.Browsable(False)> Vydajova = 46
 End Enum
 
 #End Region
@@ -556,6 +558,10 @@ Public Enum eCenoveHladiny
     <Browsable(False)> <Description("Nepoužitá")> Nepouzita = 68
     <Browsable(False)> <Description("Podľa IČO")> Podla_reg_ico = 69
     <Browsable(False)> <Description("Pre program formuly")> PreProgramFormuly = 70
+    ' s16g002s: label price choices of 002 GridEtikety (wholesale default, the with-VAT price, the distributor price)
+    <Browsable(False)> <Description("Veľkoobchod")> Velkoobchod = 71
+    <Browsable(False)> <Description("S DPH")> S_DPH = 72
+    <Browsable(False)> <Description("Distribútorská cena")> eDistributorskaCena = 73
 End Enum
 
 Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu

@@ -1240,6 +1240,8 @@ Public Enum eTypMJ
     <System.ComponentModel.Browsable(False)> Radadecimalna = 18
     ' s16g002s: the other version's unit with its own package EAN (002 EditMJPV enables the package-EAN editor for it)
     <System.ComponentModel.Browsable(False)> Preparek = 19
+    ' s16g002s: the other version's basic unit type (002 GridEtikety converts a label's purchase price to the base unit for it)
+    <System.ComponentModel.Browsable(False)> Zakladna = 20
 End Enum
 
 Public Enum eTypMJPV

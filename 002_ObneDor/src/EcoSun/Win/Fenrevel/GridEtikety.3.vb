@@ -158,7 +158,7 @@ Namespace EcoSun.Win.Fenrevel
             AddHandler grid.CustomColumnDisplayText, New DevExpress.XtraGrid.Views.Base.CustomColumnDisplayTextEventHandler(Sub(sender, e)
 
                                                                                                                                 If e.Column.FieldName = atributPre Then
-                                                                                                                                    e.DisplayText = DirectCast(DirectCast(sender, DevExpress.XtraGrid.Views.Grid.GridView).GetRow(e.RowHandle), tEtiketa)?.GetPropertyValue(atributPre)?.ToString()
+                                                                                                                                    e.DisplayText = DirectCast(DirectCast(sender, DevExpress.XtraGrid.Views.Grid.GridView).GetRow(DirectCast(sender, DevExpress.XtraGrid.Views.Grid.GridView).GetRowHandle(e.ListSourceRowIndex)), tEtiketa)?.Evaluate(DevExpress.Data.Filtering.CriteriaOperator.Parse(atributPre))?.ToString()
                                                                                                                                 End If
 
                                                                                                                             End Sub)

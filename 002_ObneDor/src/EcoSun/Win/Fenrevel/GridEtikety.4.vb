@@ -327,7 +327,7 @@ Partial Public Class GridEtikety
                         ZoznamPolozek.AddRange(
                             lCennik.CennikPolozky.Cast(Of tCennikPolozka).Where(
                             Function(p)
-                                Return InStr(t, p.Id.ToStringWithoutBrackets) <> 0
+                                Return InStr(t, p.Oid.ToString()) <> 0
                             End Function))
 
                     Case eTypVyberu.Vsetky
