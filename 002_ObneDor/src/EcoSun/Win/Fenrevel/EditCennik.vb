@@ -131,8 +131,8 @@ Public Class EditCennik
     Private Sub BLookUpEditPlatnost_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BImgComBoxEditPlatnost.EditValueChanged
         ' CInt of a null edit value gives 0. ContentVisible hides only the editor, so the item
         ' keeps its place in the layout.
-        LayoutControlItemZaciatok.ContentVisible = CInt(BImgComBoxEditPlatnost.EditValue) = Data.tCennik.ePlatnost.podlaDatumu
-        LayoutControlItemKoniec.ContentVisible = CInt(BImgComBoxEditPlatnost.EditValue) = Data.tCennik.ePlatnost.podlaDatumu
+        LayoutControlItemZaciatok.ContentVisible = CInt(BImgComBoxEditPlatnost.EditValue) = Data.tCennik.ePlatnost.Platný_Od_Do
+        LayoutControlItemKoniec.ContentVisible = CInt(BImgComBoxEditPlatnost.EditValue) = Data.tCennik.ePlatnost.Platný_Od_Do
     End Sub
 
     Private Sub BLookUpEditTypCennika_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BImgComBoxEditTypCennika.EditValueChanged
@@ -152,7 +152,7 @@ Public Class EditCennik
         End If
 
         Dim novaVisibility As LayoutVisibility =
-            If(vybranyTypCennika = Data.tCennik.eTypCennika.Nakup, LayoutVisibility.Never, LayoutVisibility.Always)
+            If(vybranyTypCennika = Data.tCennik.eTypCennika.Nakupny, LayoutVisibility.Never, LayoutVisibility.Always)
 
         For Each polozka In {BLayoutControlItemDruhCeny, BLayoutControlItemHladina, BLayoutControlItemLenPreEShop, BLayoutControlItemNieZlavy}
             polozka.Visibility = novaVisibility

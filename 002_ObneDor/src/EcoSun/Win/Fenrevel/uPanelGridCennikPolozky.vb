@@ -167,7 +167,7 @@ Public Class uPanelGridCennikPolozky
     ''' </summary>
     Public Sub ZmenHlavickuStlpca()
         If Not lcolumnSDph Is Nothing AndAlso Not lcolumnBezDph Is Nothing AndAlso Not parentCennik Is Nothing Then
-            If parentCennik.Charakter = tCennik.eCharakterCennika.SDPH Then
+            If parentCennik.Charakter = tCennik.eCharakterCennika.Maloobchodný Then
                 'nastavenie nazvov stlpca podla pouziteho DPH  s DPH
                 lcolumnSDph.AppearanceHeader.Options.UseFont = True
                 lcolumnSDph.AppearanceCell.Options.UseFont = True
@@ -455,7 +455,7 @@ Public Class uPanelGridCennikPolozky
             Select Case e.Column.FieldName
                 Case "CenaDph"
                     e.Column.OptionsColumn.AllowIncrementalSearch = False
-                    If parentCennik.Charakter = tCennik.eCharakterCennika.SDPH Then
+                    If parentCennik.Charakter = tCennik.eCharakterCennika.Maloobchodný Then
                         e.Column.OptionsColumn.AllowEdit = True
                     Else
                         e.Column.OptionsColumn.AllowEdit = False
@@ -468,7 +468,7 @@ Public Class uPanelGridCennikPolozky
 
                 Case "CenaBezDph"
                     e.Column.OptionsColumn.AllowIncrementalSearch = False
-                    If parentCennik.Charakter = tCennik.eCharakterCennika.BezDPH Then
+                    If parentCennik.Charakter = tCennik.eCharakterCennika.Veľkoobchodný Then
                         e.Column.OptionsColumn.AllowEdit = True
                     Else
                         e.Column.OptionsColumn.AllowEdit = False

@@ -50,7 +50,7 @@ Public Class EditCennikPolozka
         Me.BindXpoTextEdit(Me.BCalcEditCenaBezDPH, "CenaBezDph")
 
         ' Only the price the list is kept in can be typed; the other is always derived from it.
-        If CType(Me.EditObject, tCennikPolozka).Cennik.Charakter = tCennik.eCharakterCennika.BEZ_DPH Then
+        If CType(Me.EditObject, tCennikPolozka).Cennik.Charakter = tCennik.eCharakterCennika.Veľkoobchodný Then
             Me.BCalcEditCenaDPH.Enabled = False
             Me.BCalcEditCenaBezDPH.Enabled = True
         Else
