@@ -83,7 +83,7 @@ Public Class FormNacitanieKarietzAPI
         Dim irkList As New List(Of String)
         Dim fileResult As String = String.Empty
         Dim vysledok As Result
-        Using logInfo As IFileLogger = Logger.GetLogger(Me.AplikaciaData, "API", True, True, True, "txt", "")
+        Using logInfo As ObneDor.EcoSun.Data.IFileLogger = Logger.GetLogger(Me.AplikaciaData, "API", True, True, True, "txt", "")
             Try
                 For Each katalog In data
                     Dim xrefIrz As String = katalog.Cislo
