@@ -127,44 +127,44 @@ Friend Module KatalogExtensions
         ' Example: price 12.50 at level Cena3 with CenaBezDph3 = 0 writes 12.50 and the date. With
         ' CenaBezDph3 = 10 and no overwrite flag, the 10 stays.
         If cena > 0 Then
-            If formData.CenovaHladina = eCenoveHladiny.Cena1 Then
+            If formData.CenovaHladina = eCenoveHladiny.Cena_1 Then
                 If novyKatalog OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph1 = 0 Then
                     katalog.CenaBezDph1 = cena
                     ' The validity date is written only together with the price, so the two always
                     ' change as a pair.
                     katalog.PlatnostCeny1 = datumPlatnosti
                 End If
-            ElseIf formData.CenovaHladina = eCenoveHladiny.Cena2 Then
+            ElseIf formData.CenovaHladina = eCenoveHladiny.Cena_2 Then
                 If novyKatalog OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph2 = 0 Then
                     katalog.CenaBezDph2 = cena
                     katalog.PlatnostCeny2 = datumPlatnosti
                 End If
-            ElseIf formData.CenovaHladina = eCenoveHladiny.Cena3 Then
+            ElseIf formData.CenovaHladina = eCenoveHladiny.Cena_3 Then
                 If novyKatalog OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph3 = 0 Then
                     katalog.CenaBezDph3 = cena
                     katalog.PlatnostCeny3 = datumPlatnosti
                 End If
-            ElseIf formData.CenovaHladina = eCenoveHladiny.Cena4 Then
+            ElseIf formData.CenovaHladina = eCenoveHladiny.Cena_4 Then
                 If novyKatalog OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph4 = 0 Then
                     katalog.CenaBezDph4 = cena
                     katalog.PlatnostCeny4 = datumPlatnosti
                 End If
-            ElseIf formData.CenovaHladina = eCenoveHladiny.Cena5 Then
+            ElseIf formData.CenovaHladina = eCenoveHladiny.Cena_5 Then
                 If novyKatalog OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph5 = 0 Then
                     katalog.CenaBezDph5 = cena
                     katalog.PlatnostCeny5 = datumPlatnosti
                 End If
-            ElseIf formData.CenovaHladina = eCenoveHladiny.Cena6 Then
+            ElseIf formData.CenovaHladina = eCenoveHladiny.Cena_6 Then
                 If novyKatalog OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph6 = 0 Then
                     katalog.CenaBezDph6 = cena
                     katalog.PlatnostCeny6 = datumPlatnosti
                 End If
-            ElseIf formData.CenovaHladina = eCenoveHladiny.Cena7 Then
+            ElseIf formData.CenovaHladina = eCenoveHladiny.Cena_7 Then
                 If novyKatalog OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph7 = 0 Then
                     katalog.CenaBezDph7 = cena
                     katalog.PlatnostCeny7 = datumPlatnosti
                 End If
-            ElseIf formData.CenovaHladina = eCenoveHladiny.Cena8 Then
+            ElseIf formData.CenovaHladina = eCenoveHladiny.Cena_8 Then
                 If novyKatalog OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph8 = 0 Then
                     katalog.CenaBezDph8 = cena
                     katalog.PlatnostCeny8 = datumPlatnosti
@@ -283,42 +283,42 @@ Friend Module KatalogExtensions
             Dim cena As Decimal = article.EntryPrice
             Dim datumPlatnosti = formData.DatumPlatnostiPredajnejCeny
             If cena > 0 Then
-                If formData.CenovaHladina = eCenoveHladiny.Cena1 Then
+                If formData.CenovaHladina = eCenoveHladiny.Cena_1 Then
                     If katalog.NovyZaznam OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph1 = 0 Then
                         katalog.CenaBezDph1 = cena
                         katalog.PlatnostCeny1 = datumPlatnosti
                     End If
-                ElseIf formData.CenovaHladina = eCenoveHladiny.Cena2 Then
+                ElseIf formData.CenovaHladina = eCenoveHladiny.Cena_2 Then
                     If katalog.NovyZaznam OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph2 = 0 Then
                         katalog.CenaBezDph2 = cena
                         katalog.PlatnostCeny2 = datumPlatnosti
                     End If
-                ElseIf formData.CenovaHladina = eCenoveHladiny.Cena3 Then
+                ElseIf formData.CenovaHladina = eCenoveHladiny.Cena_3 Then
                     If katalog.NovyZaznam OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph3 = 0 Then
                         katalog.CenaBezDph3 = cena
                         katalog.PlatnostCeny3 = datumPlatnosti
                     End If
-                ElseIf formData.CenovaHladina = eCenoveHladiny.Cena4 Then
+                ElseIf formData.CenovaHladina = eCenoveHladiny.Cena_4 Then
                     If katalog.NovyZaznam OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph4 = 0 Then
                         katalog.CenaBezDph4 = cena
                         katalog.PlatnostCeny4 = datumPlatnosti
                     End If
-                ElseIf formData.CenovaHladina = eCenoveHladiny.Cena5 Then
+                ElseIf formData.CenovaHladina = eCenoveHladiny.Cena_5 Then
                     If katalog.NovyZaznam OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph5 = 0 Then
                         katalog.CenaBezDph5 = cena
                         katalog.PlatnostCeny5 = datumPlatnosti
                     End If
-                ElseIf formData.CenovaHladina = eCenoveHladiny.Cena6 Then
+                ElseIf formData.CenovaHladina = eCenoveHladiny.Cena_6 Then
                     If katalog.NovyZaznam OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph6 = 0 Then
                         katalog.CenaBezDph6 = cena
                         katalog.PlatnostCeny6 = datumPlatnosti
                     End If
-                ElseIf formData.CenovaHladina = eCenoveHladiny.Cena7 Then
+                ElseIf formData.CenovaHladina = eCenoveHladiny.Cena_7 Then
                     If katalog.NovyZaznam OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph7 = 0 Then
                         katalog.CenaBezDph7 = cena
                         katalog.PlatnostCeny7 = datumPlatnosti
                     End If
-                ElseIf formData.CenovaHladina = eCenoveHladiny.Cena8 Then
+                ElseIf formData.CenovaHladina = eCenoveHladiny.Cena_8 Then
                     If katalog.NovyZaznam OrElse formData.PrepisovatCenu = True OrElse katalog.CenaBezDph8 = 0 Then
                         katalog.CenaBezDph8 = cena
                         katalog.PlatnostCeny8 = datumPlatnosti

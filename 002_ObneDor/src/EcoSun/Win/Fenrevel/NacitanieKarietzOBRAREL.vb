@@ -66,7 +66,7 @@ Public Class NacitanieKarietzOBRAREL
 		Dim visBLayoutControlItemKodProduktu As Boolean
 
 		Select Case typNacitaniaKariet
-			Case eTypNacitaniaObrarelKariet.JednejKarty, eTypNacitaniaObrarelKariet.CienyJednejKarty
+			Case eTypNacitaniaObrarelKariet.JednejKarty, eTypNacitaniaObrarelKariet.CenyJednejKarty
 				visBLayoutControlItemKodProduktu = True
 				BCheckEditVymazatOstatne.Checked = False
 				Exit Select

@@ -340,7 +340,7 @@ Public Class uPanelCennik
 
 
     Private Sub BarImportIndividCennikQuatavia_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarImportIndividCennikQuatavia.ItemClick
-        Dim form As New ImportDbf(oAplikaciaWin)
+        Dim form As New Global.ObneDor.SelneRix.Win.ImportDbf(oAplikaciaWin)
         form.ShowDialog()
         form.Dispose()
     End Sub
