@@ -102,13 +102,13 @@ Public Class FormZmenaDPH
             lRadioGroup = DirectCast(lcRoot.GetControlByName("BRadioGroupVypocetCeny" & i.ToString()), bRadioGroup)
             ' A price level whose character is DPH_nema starts unchecked. NastavCharakterCien maps
             ' unchecked levels back to DPH_nema.
-            If CInt(NastaveniaOasis.GetMemberValue(CHARAKTER_CENY & i.ToString())) <> eCharakterCeny.DPH_nema Then
+            If CInt(NastaveniaOasis.GetMemberValue(CHARAKTER_CENY & i.ToString())) <> eCharakterCeny.Nepoužívať Then
                 lCheckEdit.Checked = True
                 lCheckEdit.Enabled = True
                 ' Index 1 is the item with value 10 ("S DPH") and index 0 is value 0 ("Bez DPH").
                 ' NastavCharakterCien casts these item values straight to eCharakterCeny, so they
                 ' must stay equal to the matching enum members.
-                If CInt(NastaveniaOasis.GetMemberValue(CHARAKTER_CENY & i.ToString())) = eCharakterCeny.DPH_dodavatel Then
+                If CInt(NastaveniaOasis.GetMemberValue(CHARAKTER_CENY & i.ToString())) = eCharakterCeny.Maloobchodná Then
                     lRadioGroup.SelectedIndex = 1 '10
                 Else
                     lRadioGroup.SelectedIndex = 0
@@ -265,21 +265,21 @@ Public Class FormZmenaDPH
                 Else
                     Select Case i
                         Case 1
-                            lCharakterCien.CharakterCeny1 = eCharakterCeny.DPH_nema
+                            lCharakterCien.CharakterCeny1 = eCharakterCeny.Nepoužívať
                         Case 2
-                            lCharakterCien.CharakterCeny2 = eCharakterCeny.DPH_nema
+                            lCharakterCien.CharakterCeny2 = eCharakterCeny.Nepoužívať
                         Case 3
-                            lCharakterCien.CharakterCeny3 = eCharakterCeny.DPH_nema
+                            lCharakterCien.CharakterCeny3 = eCharakterCeny.Nepoužívať
                         Case 4
-                            lCharakterCien.CharakterCeny4 = eCharakterCeny.DPH_nema
+                            lCharakterCien.CharakterCeny4 = eCharakterCeny.Nepoužívať
                         Case 5
-                            lCharakterCien.CharakterCeny5 = eCharakterCeny.DPH_nema
+                            lCharakterCien.CharakterCeny5 = eCharakterCeny.Nepoužívať
                         Case 6
-                            lCharakterCien.CharakterCeny6 = eCharakterCeny.DPH_nema
+                            lCharakterCien.CharakterCeny6 = eCharakterCeny.Nepoužívať
                         Case 7
-                            lCharakterCien.CharakterCeny7 = eCharakterCeny.DPH_nema
+                            lCharakterCien.CharakterCeny7 = eCharakterCeny.Nepoužívať
                         Case 8
-                            lCharakterCien.CharakterCeny8 = eCharakterCeny.DPH_nema
+                            lCharakterCien.CharakterCeny8 = eCharakterCeny.Nepoužívať
                     End Select
                 End If
             Next
