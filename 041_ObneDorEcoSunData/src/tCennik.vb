@@ -343,6 +343,9 @@ Public Class tCennik
         <Description("Maloobchodný cenník")> Maloobchodný = 10
         ' r8a: member 021's ImportDBF (another version's VFP price-list import) names
         <Description("Odberateľský cenník")> odberatelsky = 20
+        ' s16g002s: the other version's basic and unset list characters (002 EditCennik's defaults for a new list)
+        <System.ComponentModel.Browsable(False)> Zakladny = 21
+        <System.ComponentModel.Browsable(False)> Nezadany = 22
     End Enum
 
     ''' <summary>
@@ -354,6 +357,11 @@ Public Class tCennik
         <Description("Všeobecný cenník (akcia, leták)")> Všeobecný_akcia_leták = 10
         <Description("Cena z karty")> CenaZKarty = -1
         <Description("Nákupný")> Nakupny = 20
+        ' s16g002s: the other version's list types (002 EditCennik/GridCennik: all (removed from the choice), sale, Nabor and stock lists hide the partners tab)
+        <System.ComponentModel.Browsable(False)> vsetky = 30
+        <System.ComponentModel.Browsable(False)> Predaj = 31
+        <System.ComponentModel.Browsable(False)> Nabor = 32
+        <System.ComponentModel.Browsable(False)> skladove = 33
     End Enum
 
     ''' <summary>
@@ -364,6 +372,9 @@ Public Class tCennik
         <Description("Platný")> Platný = 2
         <Description("Platný od - do")> Platný_Od_Do = 3
         <Description("Neplatný")> Neplatný = 1
+        ' s16g002s: 002 EditCennik: a new list's unset validity (0, which matches no other member) and the validity it then gets
+        <System.ComponentModel.Browsable(False)> BezDefinovanejPlatnosti = 0
+        <System.ComponentModel.Browsable(False)> ustVSklade = 4
     End Enum
 
     Public Enum eHladina

@@ -107,10 +107,10 @@ Public Class EditCennik
         ' These only rename the price-kind captions. The stored enum values stay the same.
         If CType(AplikaciaData, Data.AplikaciaDataEcosun).SpolocneAppData.Evmevia Then
             BImageComboBoxEditDruh.PremenujItem(New System.Enum() {Data.eDruhCeny.Akcia}, New String() {"Akcia"})
-            BImageComboBoxEditDruh.PremenujItem(New System.Enum() {Data.eDruhCeny.Nas_tip}, New String() {"Náš tip"})
+            BImageComboBoxEditDruh.PremenujItem(New System.Enum() {Data.eDruhCeny.Tip}, New String() {"Náš tip"})
         End If
         If CType(AplikaciaData, Data.AplikaciaDataEcosun).SpolocneAppData.Miverio Then
-            BImageComboBoxEditDruh.PremenujItem(New System.Enum() {Data.eDruhCeny.Nas_tip}, New String() {"Outlet"})
+            BImageComboBoxEditDruh.PremenujItem(New System.Enum() {Data.eDruhCeny.Tip}, New String() {"Outlet"})
         End If
     End Sub
 

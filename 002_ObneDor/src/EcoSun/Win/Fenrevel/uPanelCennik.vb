@@ -67,7 +67,7 @@ Public Class uPanelCennik
                     ' A list is valid when its Platnost is ZnamaPlatnost, or when it is
                     ' NiektoraPlatnost and today falls within DatumOd..DatumDo, inclusive at both
                     ' ends. For "N" the whole expression is negated.
-                    newCriteria = CriteriaOperator.Parse(String.Format("({0} = ?) or ({1} = ? and {2} <= ? and {3} >= ?)", "Platnost", "Platnost", "DatumOd", "DatumDo"), tCennik.ePlatnost.ZnamaPlatnost, tCennik.ePlatnost.NiektoraPlatnost, Now.Date, Now.Date)
+                    newCriteria = CriteriaOperator.Parse(String.Format("({0} = ?) or ({1} = ? and {2} <= ? and {3} >= ?)", "Platnost", "Platnost", "DatumOd", "DatumDo"), tCennik.ePlatnost.Platný, tCennik.ePlatnost.Platný_Od_Do, Now.Date, Now.Date)
                     If lToolbarComboItem.Kluc.ToString() = "N" Then
                         newCriteria = newCriteria.Not()
                     End If
