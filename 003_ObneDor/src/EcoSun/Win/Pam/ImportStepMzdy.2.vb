@@ -252,7 +252,7 @@ Partial Public Class ImportStepMzdy
         ' ID_PPNEM or ELDP_IDPP are removed even if the employee stays.
         Dim zobrataniBezProtuhodnoty = New HashSet(Of Integer)(pomerySBruttopriamo.Keys.Except(povoleniBruttopriamo.Select(Function(pair) pair.Key)))
 
-        For Each tab In Tabulky.Values
+        For Each tab As DataTable In Tabulky.Values
             ' The rows are copied to a list first, because removing from tab.Rows while
             ' enumerating it directly would break the loop.
             For Each row In tab.Rows.Cast(Of DataRow)().ToList()

@@ -146,7 +146,7 @@ Partial Public Class ImportStepMzdy
       Return Ref(GetType(tZdravPoistovna), poistovna)
     End If
     ' Two rows are enough to detect an ambiguous code.
-    Dim riadky As List(Of DataRow) = Riadky("institut").Where(Function(riadok As DataRow)
+    Dim riadky As List(Of DataRow) = Me.Riadky("institut").Where(Function(riadok As DataRow)
                                                                 Return S(riadok, "KOD_ZP2") = skutocnyKod OrElse S(riadok, "INSEXTKOD").StartsWith(skutocnyKod & "|")
                                                               End Function).Take(2).ToList
     If riadky.Count > 1 Then

@@ -100,7 +100,7 @@ Namespace EcoSun.Win.Pam
                 Dim cislo = CInt(pomer.Polia("Cislo"))
                 Dim zamestnanec = I(ZdrojPomerov(cislo), "ID_MZ11")
                 Dim datum As New Date(CInt(mzda.Polia("Rok")), CInt(mzda.Polia("Mesiac")), 1)
-                Dim pocet = MesacnePomery.Values.Count(Function(p) I(p, "ID_MZ11") = zamestnanec AndAlso DatumOd(p, "DATOD").Year <= datum.Year AndAlso (DatumOd(p, "DATOD").Year < datum.Year OrElse DatumOd(p, "DATOD").Month <= datum.Month) AndAlso (DatumDo(p, "DATOD") Is Nothing OrElse DatumDo(p, "DATOD").Value >= datum))
+                Dim pocet = MesacnePomery.Values.AsEnumerable.Count(Function(p) I(p, "ID_MZ11") = zamestnanec AndAlso DatumOd(p, "DATOD").Year <= datum.Year AndAlso (DatumOd(p, "DATOD").Year < datum.Year OrElse DatumOd(p, "DATOD").Month <= datum.Month) AndAlso (DatumDo(p, "DATOD") Is Nothing OrElse DatumDo(p, "DATOD").Value >= datum))
                 ' Leave rows carry no employment id, so they are applied only when exactly one
                 ' monthly employment is in force. The warning is raised only if the employee has
                 ' leave rows.
