@@ -14,7 +14,7 @@ Partial Friend Class ImportExcelPAM
         Dim mDefMzdPol As IEnumerable(Of Object) = Nothing
         ' First day of the accounting month, so a definition that starts later in that same month
         ' is not yet valid.
-        Dim mDatPlatnostOd As Date = New Date(((App.ROT.AppRok.Rok).ToInteger), App.ROT.Obdobie, 1)
+        Dim mDatPlatnostOd As Date = New Date(((oAplikaciaData.ROT.AppRok.Rok).ToInteger), oAplikaciaData.ROT.Obdobie, 1)
 
         If IsNothing(in_Uow) Then
             mDefMzdPol = From a In dc_DefiniciaMzdovaPolozka

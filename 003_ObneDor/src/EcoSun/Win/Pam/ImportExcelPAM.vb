@@ -97,7 +97,7 @@ Partial Friend Class ImportExcelPAM
             ' One IBAN can match several account records. Each one tied to an employee with a
             ' filled name gets the new name. Records without an employee or without a name are
             ' left unchanged.
-            Dim lTBankovyUcet As New XPCollectionSun(Of Data.tBankovyUcet)(uow, CriteriaOperator.Parse(String.Format("{0}=?", Data.tBankovyUcet.Cols.IBAN), IBAN))
+            Dim lTBankovyUcet As New XPCollectionSun(Of Data.tBankovyUcet)(uow, CriteriaOperator.Parse(String.Format("{0}=?", Data.tBankovyUcet.ColumnNames.IBAN), IBAN))
             If lTBankovyUcet.Count > 0 Then
                 For Each lTBankucetZam In lTBankovyUcet
                     If lTBankucetZam.Kmen Is Nothing OrElse String.IsNullOrEmpty(lTBankucetZam.Kmen.PriezviskoMenoTitul) Then Continue For
@@ -158,7 +158,7 @@ Partial Friend Class ImportExcelPAM
             xCisloPp0 = Retazce.IbaCisla(GetCellValue(sheet, i, xCisloPP))
             If String.IsNullOrEmpty(xCisloPp0) Then Continue For
             AplikaciaWin.SplashUpdate(String.Format("Cislo PP: {0}", xCisloPp0), String.Empty, i, False)
-            tPracPomer = uow.FindObject(Of Data.tPamPracovnyPomer)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tPamPracovnyPomer.Cols.Cislo), xCisloPp0))
+            tPracPomer = uow.FindObject(Of Data.tPamPracovnyPomer)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tPamPracovnyPomer.ColumnNames.Cislo), xCisloPp0))
             ' An unknown contract number is logged with its row and the row is not counted.
             If tPracPomer Is Nothing Then
                 zapisLogovyRiadok(String.Format("&CNa riadku {1}. Zamestnanec s číslom PP {0} nie je zadaný v pracovných pomeroch.", xCisloPp0, i))
@@ -196,10 +196,10 @@ Partial Friend Class ImportExcelPAM
             ' quarter can hold separate records for different amounts.
             If PremiaCela = 0 Then
                 tPriemery = uow.FindObject(Of Data.tPamPriemeryNaNahradu)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=? And {2}=?",
-                                                                                                             Data.tPamPriemeryNaNahradu.Cols.PracPomer, Data.tPamPriemeryNaNahradu.Cols.Rok, Data.tPamPriemeryNaNahradu.Cols.Kvartal), tPracPomer.Oid, GetCDec(xRok0), GetCDec(xKvartal0)))
+                                                                                                             Data.tPamPriemeryNaNahradu.ColumnNames.PracPomer, Data.tPamPriemeryNaNahradu.ColumnNames.Rok, Data.tPamPriemeryNaNahradu.ColumnNames.Kvartal), tPracPomer.Oid, GetCDec(xRok0), GetCDec(xKvartal0)))
             Else
                 tPriemery = uow.FindObject(Of Data.tPamPriemeryNaNahradu)(CriteriaOperator.Parse(String.Format("{0}=? And {1}=? And {2}=? And {3}=?",
-                                                                                                             Data.tPamPriemeryNaNahradu.Cols.PracPomer, Data.tPamPriemeryNaNahradu.Cols.Rok, Data.tPamPriemeryNaNahradu.Cols.Kvartal, Data.tPamPriemeryNaNahradu.Cols.KvartalnaOdmenaCela), tPracPomer.Oid, GetCDec(xRok0), GetCDec(xKvartal0), PremiaCela))
+                                                                                                             Data.tPamPriemeryNaNahradu.ColumnNames.PracPomer, Data.tPamPriemeryNaNahradu.ColumnNames.Rok, Data.tPamPriemeryNaNahradu.ColumnNames.Kvartal, Data.tPamPriemeryNaNahradu.ColumnNames.KvartalnaOdmenaCela), tPracPomer.Oid, GetCDec(xRok0), GetCDec(xKvartal0), PremiaCela))
             End If
             If tPriemery Is Nothing Then
                 ' A new record gets only its key fields here. Everything else comes from the
@@ -288,9 +288,9 @@ Partial Friend Class ImportExcelPAM
                 xUcetMaDat0 = xUcetMaDat0.Trim
                 ' Exact account match first. If that fails, the first three characters are looked
                 ' up instead, which needs the value to have at least three characters.
-                UcetMD = uow.FindObject(Of Data.tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tUcetAnalytika.Cols.Ucet), xUcetMaDat0))
+                UcetMD = uow.FindObject(Of Data.tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tUcetAnalytika.ColumnNames.Ucet), xUcetMaDat0))
                 If UcetMD Is Nothing Then
-                    UcetMD = uow.FindObject(Of Data.tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tUcetAnalytika.Cols.Ucet), xUcetMaDat0.Substring(0, 3)))
+                    UcetMD = uow.FindObject(Of Data.tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tUcetAnalytika.ColumnNames.Ucet), xUcetMaDat0.Substring(0, 3)))
                 End If
             Else
                 UcetMD = Nothing
@@ -299,9 +299,9 @@ Partial Friend Class ImportExcelPAM
             If Not String.IsNullOrEmpty(xUcetDal0) Then
                 xUcetDal0 = xUcetDal0.Trim
                 ' Same exact-then-three-character lookup as for the debit account.
-                UcetDAL = uow.FindObject(Of Data.tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tUcetAnalytika.Cols.Ucet), xUcetDal0))
+                UcetDAL = uow.FindObject(Of Data.tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tUcetAnalytika.ColumnNames.Ucet), xUcetDal0))
                 If UcetDAL Is Nothing Then
-                    UcetDAL = uow.FindObject(Of Data.tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tUcetAnalytika.Cols.Ucet), xUcetDal0.Substring(0, 3)))
+                    UcetDAL = uow.FindObject(Of Data.tUcetAnalytika)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tUcetAnalytika.ColumnNames.Ucet), xUcetDal0.Substring(0, 3)))
                 End If
             Else
                 UcetDAL = Nothing
@@ -346,7 +346,7 @@ Partial Friend Class ImportExcelPAM
 
             xHS0 = GetCellValue(sheet, i, xHS)
             If Not String.IsNullOrEmpty(xHS0) Then
-                HS = uow.FindObject(Of Data.tHS)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tHS.Cols.Cislo), xHS0.Trim))
+                HS = uow.FindObject(Of Data.tHS)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tHS.ColumnNames.Cislo), xHS0.Trim))
             Else
                 HS = Nothing
             End If
@@ -357,19 +357,19 @@ Partial Friend Class ImportExcelPAM
                 ' The insurer code is cut to its first two characters after trimming, e.g. "25
                 ' abc" becomes "25". The length is checked before trimming.
                 If xZPkod0.Length > 2 Then xZPkod0 = xZPkod0.Trim.Substring(0, 2)
-                ZdravPoistovna = uow.FindObject(Of Data.tZdravPoistovna)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tZdravPoistovna.Cols.ZpKodPoistovne), xZPkod0))
+                ZdravPoistovna = uow.FindObject(Of Data.tZdravPoistovna)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tZdravPoistovna.ColumnNames.ZpKodPoistovne), xZPkod0))
             Else
                 ' The name is tried only when the code cell is empty. A code that finds nothing
                 ' leaves no insurer and does not fall back to the name.
                 If Not String.IsNullOrEmpty(xZPnazov0) Then
-                    ZdravPoistovna = uow.FindObject(Of Data.tZdravPoistovna)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tZdravPoistovna.Cols.Nazov), xZPnazov0.Trim))
+                    ZdravPoistovna = uow.FindObject(Of Data.tZdravPoistovna)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tZdravPoistovna.ColumnNames.Nazov), xZPnazov0.Trim))
                 Else
                     ZdravPoistovna = Nothing
                 End If
             End If
 
             ' Definitions are keyed by sequence number, so existing ones are updated in place.
-            PamDefinicaZ = uow.FindObject(Of Data.tPamDefinicieZauctovania)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tPamDefinicieZauctovania.Cols.PoradCislo), PoradoveCislo))
+            PamDefinicaZ = uow.FindObject(Of Data.tPamDefinicieZauctovania)(CriteriaOperator.Parse(String.Format("{0}=?", Data.tPamDefinicieZauctovania.ColumnNames.PoradCislo), PoradoveCislo))
             If PamDefinicaZ Is Nothing Then
                 PamDefinicaZ = New Data.tPamDefinicieZauctovania(uow) With {.PoradCislo = PoradoveCislo}
             End If

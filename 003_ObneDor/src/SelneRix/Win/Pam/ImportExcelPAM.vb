@@ -219,7 +219,7 @@ Partial Class ImportExcelPAM
 
             '-----------------------------------------------------------------------------------------------------------
 
-            AplikaciaWin.SplashUpdate($"Cislo PP: {cisloPP}",, riadok)
+            AplikaciaWin.SplashUpdate($"Cislo PP: {cisloPP}", "", riadok)
 
             ' The contract is matched by exact equality of Cislo against the text produced from
             ' the sheet cell. FindObject returns a single object, so if several contracts shared a
