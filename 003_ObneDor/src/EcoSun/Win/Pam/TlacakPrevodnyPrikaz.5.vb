@@ -58,7 +58,7 @@ Namespace EcoSun.Win.Pam
                 ldDan -= CDec(Uow.Evaluate(Of tPamMzdyVypocet)(CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocet.M3_964)})"), lCriteriaBase))
                 ldDan -= CDec(Uow.Evaluate(Of tPamMzdyVypocet)(CriteriaOperator.Parse($"Sum({NameOf(tPamMzdyVypocet.ZamestnaneckaPremia)})"), lCriteriaBase))
 
-                Dim lCriteriaMzdovaPolozka = CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka)}.{NameOf(tPamMzdovaPolozka.Kod)}=?", "M2_966")
+                Dim lCriteriaMzdovaPolozka = CriteriaOperator.Parse($"{NameOf(tPamMzdyVypocetPolozky.MzdovaPolozka)}.{NameOf(tDefiniciaMzdovaPolozka.Kod)}=?", "M2_966")
                 Dim lCriteriaSpolu = GroupOperator.Combine(GroupOperatorType.And, lCriteriaBaseOpausti, lCriteriaMzdovaPolozka)
                 ' Payroll item rows reach the HS through PracovnyPomer, not PracPomer, so they are
                 ' filtered with lCriteriaBaseOpausti rather than lCriteriaBase.
@@ -173,7 +173,7 @@ Namespace EcoSun.Win.Pam
             ' Supplementary pension rows reach the HS through PamDDS.PamPracovnyPomer, so they
             ' need their own HS path. They are combined with the bare period, because
             ' lCriteriaBase uses a path that exists only on tPamMzdyVypocet.
-            Dim lCriteriaPamDDS = DajCriteriaPreOstatne($"{NameOf(tPamDDSVypocet.PamDDS)}.{NameOf(tPamDDS.PamPracovnyPomer)}.{NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamPracovnyPomerParametre.HS)}.{NameOf(tPrijemokzdroja.Oid)}")
+            Dim lCriteriaPamDDS = DajCriteriaPreOstatne($"{NameOf(tPamDDSVypocet.PamDDS)}.{NameOf(tPamDDS.PamPracovnyPomer)}.{NameOf(tPamPracovnyPomer.Parametre)}.{NameOf(tPamPracovnyPomerParametre.HS)}.{NameOf(tHS.Oid)}")
             Dim lDDSSpolu = CDec(Uow.Evaluate(Of tPamDDSVypocet)(CriteriaOperator.Parse("Sum(" & NameOf(tPamDDSVypocet.CiastkaZamestnanec) & " + " & NameOf(tPamDDSVypocet.CiastkaZamestnavatel) & ")"),
                     GroupOperator.Combine(GroupOperatorType.And, lCriteriaObdobie, lCriteriaPamDDS)))
             Dim lDDSPredplatene = CDec(Uow.Evaluate(Of tPrikazPolozka)(CriteriaOperator.Parse("Sum(" & NameOf(tPrikazPolozka.Ciastka) & ")"), GroupOperator.Combine(GroupOperatorType.And, lCriteriaBaseHS, CriteriaOperator.Parse(NameOf(tPrikazPolozka.DruhPamUhrady) & " = ?", enumDruhPamUhrady.DoplnkoveDochodkSporenie))))
