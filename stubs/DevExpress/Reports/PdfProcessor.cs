@@ -9,8 +9,8 @@ namespace DevExpress.Pdf
 {
     public partial class PdfDocument
     {
-        internal PdfDocument(int pages) { Pages = new List<object>(new object[pages]); }
-        public List<object> Pages { get; }
+        internal PdfDocument(int pages) { Pages = new List<PdfPage>(); }
+        public List<PdfPage> Pages { get; }
     }
 
     public partial class PdfDocumentProcessor : IDisposable
@@ -27,11 +27,11 @@ namespace DevExpress.Pdf
             {
                 int n = 0;
                 foreach (var p in parts) using (var d = UglyToad.PdfPig.PdfDocument.Open(p)) n += d.NumberOfPages;
-                return new PdfDocument(n);
+                return new PdfDocument(n, this);
             }
         }
-        public void SaveDocument(string path) => File.WriteAllBytes(path, Merged());
-        byte[] Merged()
+        public void SaveDocument(string path) => File.WriteAllBytes(path, Stamped(Merged()));
+        internal byte[] Merged()
         {
             if (parts.Count == 0) return EmptyPdf();
             if (parts.Count == 1) return File.ReadAllBytes(parts[0]);

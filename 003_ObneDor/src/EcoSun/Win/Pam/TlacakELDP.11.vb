@@ -111,8 +111,8 @@ Partial Public Class TlacakELDP
             End If
             NaplnGroupPrehlad2019(ComboBoxEditMesiac.SelectedItem, lVyp, 0)
         Else
-            lVyp = lExportPDF.VypocitajMesacnyPrehlad(Me, False, ComboBoxEditMesiac.SelectedItem, BCalcEditDanoveNedoplatky.EditValue, B8.EditValue, BDateEdit1.EditValue)
-            lExportPDF.NaplnGroupPrehlad(Me, ComboBoxEditMesiac.SelectedItem, LayoutControlGroup16, lVyp)
+            lVyp = CType(lExportPDF, ExportToFDFPam).VypocitajMesacnyPrehlad(Me, False, ComboBoxEditMesiac.SelectedItem, BCalcEditDanoveNedoplatky.EditValue, B8.EditValue, BDateEdit1.EditValue)
+            CType(lExportPDF, ExportToFDFPam).NaplnGroupPrehlad(Me, ComboBoxEditMesiac.SelectedItem, LayoutControlGroup16, lVyp)
         End If
     End Sub
 

@@ -113,7 +113,7 @@ Partial Public Class TlacakELDP
                 ' Otherwise the stored values are copied into PrehladNaDU and then partly
                 ' overwritten below.
                 If IsNothing(mpovod) Then
-                    PrehladNaDU = New PamMesacnyPrehlad With {.Mesiac = in_Mesiac, .I_r8par40ods8 = 0}
+                    PrehladNaDU = New PamMesacnyPrehlad(uowPrehlad) With {.Mesiac = in_Mesiac, .I_r8par40ods8 = 0}
                 Else
                     NaplnStrukturuPrehladu(PrehladNaDU, mpovod)
                 End If

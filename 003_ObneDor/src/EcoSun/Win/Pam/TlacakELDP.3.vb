@@ -80,7 +80,7 @@ Partial Public Class TlacakELDP : Inherits TlacakEcoSun
         dcx_mzdove = New XPQuery(Of tPamMzdove)(Uow)
         dcx_po = New XPQuery(Of tPamOdchylky)(Uow)
 
-        Me.oSnapHelperEcosun = New SnapHelperEcoSunZmluvy(Me, eIDTlacitka._BtnTlacitPoc)
+        Me.oSnapHelperEcosun = New SnapHelperEcoSunZmluvy(Me, {eIDTlacitka._BtnTlacitPoc})
     End Sub
 
 #End Region

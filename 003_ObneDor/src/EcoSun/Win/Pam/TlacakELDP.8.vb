@@ -203,8 +203,8 @@ Namespace EcoSun.Win.Pam
                     Dim ms As IO.MemoryStream
 
                     Dim rr As DevExpress.Pdf.PdfRectangle
-                    Dim point1 As Drawing.PointF
-                    Dim size As Drawing.Size
+                    Dim point1 As System.Drawing.PointF
+                    Dim size As System.Drawing.Size
 
                     ms = New IO.MemoryStream()
                     ms.Write(byteImage, 0, byteImage.Length)
@@ -220,15 +220,15 @@ Namespace EcoSun.Win.Pam
                             ' so x 1550 is about 5.17 inches.
                             Select Case lAke
                                 Case 305
-                                    point1 = New Drawing.PointF(1550, 3126)
+                                    point1 = New System.Drawing.PointF(1550, 3126)
                                 Case 301, 307
-                                    point1 = New Drawing.PointF(1550, 2742)
+                                    point1 = New System.Drawing.PointF(1550, 2742)
                                 Case 4006
-                                    point1 = New Drawing.PointF(1550, 3126)
+                                    point1 = New System.Drawing.PointF(1550, 3126)
                                 Case 4010
-                                    point1 = New Drawing.PointF(1700, 2936)
+                                    point1 = New System.Drawing.PointF(1700, 2936)
                                 Case 4020
-                                    point1 = New Drawing.PointF(1700, 1036)
+                                    point1 = New System.Drawing.PointF(1700, 1036)
                             End Select
 
                             ' At 300 dpi, 1167 pixels is about 3.89 inches, or 280 points. The
