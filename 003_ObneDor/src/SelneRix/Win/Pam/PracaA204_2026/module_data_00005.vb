@@ -1,6 +1,6 @@
 Imports System.Xml.Serialization
 
-Namespace SelneRix.Win.Pam.PracaA204_2026
+Namespace EcoSun.Win.Pam.PracaA204_2026
     '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.6.1590.0"),  _
      System.SerializableAttribute(),  _

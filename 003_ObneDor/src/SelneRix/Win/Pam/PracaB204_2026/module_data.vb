@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Pam.PracaB204_2026
+Namespace EcoSun.Win.Pam.PracaB204_2026
 ''' <summary>
 ''' A plain class with no XML attributes that holds, in one flat object, names spread over several
 ''' module classes. The first eleven are a subset of module_data_00005, DA5356 to DA5358 come from
