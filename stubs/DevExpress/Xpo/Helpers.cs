@@ -27,6 +27,8 @@ namespace DevExpress.Xpo.Helpers
         readonly Dictionary<string, Tuple<XPClassInfo, string>> joins = new Dictionary<string, Tuple<XPClassInfo, string>>();
         readonly List<JoinNode> nodes = new List<JoinNode>();
         static int aliasSeed;
+        // The path of the member whose alias is being converted ("Osoba." for Osoba.CeleMeno): the alias's own members are relative to it.
+        string aliasPrefix = "";
         internal CriteriaToStatement(Session session, XPClassInfo root, string alias, CriteriaToStatement parent) { this.session = session; this.root = root; this.alias = alias; this.parent = parent; }
 
         public CriteriaOperator Root(CriteriaOperator criteria, bool selectDeleted)
@@ -97,9 +99,10 @@ namespace DevExpress.Xpo.Helpers
                             return parent.Convert(new OperandProperty(name.Substring(2)));
                         }
                         if (name == "^") return parent.Convert(new OperandProperty("This"));
+                        name = aliasPrefix + name;
                         var r = Resolve(name, out var owner);
                         var m = r.Item1;
-                        if (m.IsAliased) return Convert(CriteriaOperator.Parse(PrefixAlias(m.AliasExpression, name)));
+                        if (m.IsAliased) { var pre = aliasPrefix; aliasPrefix = name.Substring(0, name.LastIndexOf('.') + 1); try { return Convert(CriteriaOperator.Parse(m.AliasExpression)); } finally { aliasPrefix = pre; } }
                         if (m.IsCollection) throw new InvalidOperationException("Collection '" + name + "' needs an aggregate");
                         return new QueryOperand(m.MappingField, r.Item2, DBColumnType.Unknown);
                     }
@@ -124,7 +127,7 @@ namespace DevExpress.Xpo.Helpers
                 case AggregateOperand a:
                     {
                         if (a.IsTopLevel) return new AggregateOperand(null, Convert(a.AggregatedExpression), a.AggregateType, null);
-                        var r = Resolve(a.CollectionProperty.PropertyName, out _);
+                        var r = Resolve(aliasPrefix + a.CollectionProperty.PropertyName, out _);
                         var cm = r.Item1;
                         var elem = cm.CollectionElementType ?? throw new InvalidOperationException(a.CollectionProperty.PropertyName + " is not a collection");
                         var back = cm.GetAssociatedMember() ?? throw new InvalidOperationException("No association back from " + elem.FullName);
@@ -154,13 +157,6 @@ namespace DevExpress.Xpo.Helpers
                     }
             }
             throw new NotSupportedException("Criteria " + op.GetType().Name + " not supported");
-        }
-        static string PrefixAlias(string expr, string memberPath)
-        {
-            int i = memberPath.LastIndexOf('.');
-            if (i < 0) return expr;
-            var prefix = memberPath.Substring(0, i + 1);
-            return System.Text.RegularExpressions.Regex.Replace(expr, @"\[([^\]\^<][^\]]*)\]", mm => "[" + prefix + mm.Groups[1].Value + "]");
         }
     }
 
