@@ -376,6 +376,8 @@ Public Class _frmEditDetail
         ctrl.DataBindings.Clear()
         Dim b As New Binding(vlastnostCtrl, obj, clen, True, DataSourceUpdateMode.OnPropertyChanged)
         b.NullValue = Nothing
+        ' Mono's Binding drops the constructor's formattingEnabled (and then throws a failed push/write-back on, where .NET only reports it).
+        b.FormattingEnabled = True
         ' An empty value comes back from the editor as DBNull (Mono formats Nothing so): the object takes Nothing.
         AddHandler b.Parse, Sub(s, e) If TypeOf e.Value Is DBNull Then e.Value = Nothing
         ctrl.DataBindings.Add(b)
