@@ -33,7 +33,10 @@ namespace DevExpress.Spreadsheet
                     }
         }
 
-        public void SaveDocument(string path)
+        public void SaveDocument(string path) => File.WriteAllBytes(path, Balik());
+
+        /// <summary>The loaded package with the edited sheets, as the bytes of an .xlsx.</summary>
+        internal byte[] Balik()
         {
             var ms = new MemoryStream();
             using (var src = new ZipArchive(new MemoryStream(package), ZipArchiveMode.Read))
@@ -45,7 +48,7 @@ namespace DevExpress.Spreadsheet
                         if (sheet.doc != null) sheet.doc.Save(o);
                         else using (var i = e.Open()) i.CopyTo(o);
                 }
-            File.WriteAllBytes(path, ms.ToArray());
+            return ms.ToArray();
         }
         public void Dispose() { }
     }

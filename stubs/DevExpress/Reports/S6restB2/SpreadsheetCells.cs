@@ -15,7 +15,7 @@ using System.Xml.Linq;
 
 namespace DevExpress.Spreadsheet
 {
-    public interface IWorkbook
+    public partial interface IWorkbook
     {
         WorksheetCollection Worksheets { get; }
         void SaveDocument(string path, DocumentFormat format);
