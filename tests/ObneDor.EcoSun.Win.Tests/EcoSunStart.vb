@@ -104,7 +104,7 @@ Public NotInheritable Class EcoSunStart
     End Class
 
     ''' <summary>
-    ''' 039 MostikyWinMain under the same keys: the bridges of the module window parts in the build (016 Esc, 020 Melvavel, 027 Esw, 035 Vtz);
+    ''' 039 MostikyWinMain under the same keys: the bridges of the module window parts in the build (003 Pam, 016 Esc, 020 Melvavel, 027 Esw, 035 Vtz);
     ''' the keys of the modules whose windows are not in the build yet hold 014's base bridge (no windows of its own).
     ''' </summary>
     Private NotInheritable Class MostikyOkien
@@ -113,7 +113,7 @@ Public NotInheritable Class EcoSunStart
         Public Shared Sub Zaregistruj()
             Dim m As New MostikyOkien()
             m.Mostiky.Add(eAplikaciaTypEcosun.EswDll, New Global.ObneDor.EcoSun.Win.Esw.MostikWinEswDll)
-            m.Mostiky.Add(eAplikaciaTypEcosun.PamDll, New MostikWinPam)
+            m.Mostiky.Add(eAplikaciaTypEcosun.PamDll, New Global.ObneDor.EcoSun.Win.Pam.MostikWinPamDll)
             m.Mostiky.Add(eAplikaciaTypEcosun.VtzDll, New Global.ObneDor.EcoSun.Win.Vtz.MostikWinVtzDll)
             m.Mostiky.Add(eAplikaciaTypEcosun.EscDll, New Global.ObneDor.EcoSun.Win.Esc.MostikWinEscDll)
             m.Mostiky.Add(eAplikaciaTypEcosun.PuDll, New MostikWinPu)
