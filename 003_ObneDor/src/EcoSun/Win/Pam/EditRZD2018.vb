@@ -66,6 +66,19 @@ Partial Public Class EditRZD2018
 
     End Sub
 
+    Private Sub BSimpleButtonPrepocitaj_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BSimpleButtonPrepocitaj.Click
+        Me.BeginInvoke(New InvokeDelegate(AddressOf Vypocet))
+    End Sub
+
+    Private Sub Vypocet()
+        Me.BindingContext.Item(EditCollection).EndCurrentEdit()
+        Dim RZD As tPamRocneZD = CType(EditObject, tPamRocneZD)
+        Call New VypocetRZD().VypocitajRZD(CType(EditUnitOfWork, UnitOfWorkEcoSun), RZD, CInt(EditUnitOfWork.AplikaciaData.ROT.AppRok.Rok) - 1)
+        If IsNothing(RZD.DatumVykonaniaRZD) OrElse IsDBNull(RZD.DatumVykonaniaRZD) OrElse RZD.DatumVykonaniaRZD.Year < CInt(EditUnitOfWork.AplikaciaData.ROT.AppRok.Rok) - 1 Then RZD.DatumVykonaniaRZD = Now
+        Me.EditUnitOfWork.CommitChanges()
+        Me.Refresh()
+    End Sub
+
     Private Sub BLayoutControl1_LayoutUpgrade(ByVal sender As Object, ByVal e As DevExpress.Utils.LayoutUpgradeEventArgs) Handles BLayoutControl1.LayoutUpgrade
         MyBase.LayoutUpgradeReset(sender, e)
     End Sub
