@@ -36,14 +36,9 @@ Public Class PamZamestnanecTesty
                             Dim kalendar As New tPlanovacieKalendare(uow) With {.PopisKalendara = "Základný plánovací kalendár", .Zakladny = True}
                             uow.CommitChanges()
                         End Using
-                        ' The payroll rights (their catalogue, 041 PamOpravnenia.VytvorCiselnikOpravneni, is empty), given to the users and
-                        ' groups as the conversions give new rights (Konverzie.NaplnOpravneniaUzivatelov).
-                        Using uow As New UnitOfWorkSun(s.AppData)
-                            For Each id In {"PristupAgendaPAM", "MzdoveVypocitane"}
-                                Opravnenie.VytvorTypOpravnenia(uow, eAplikaciaTyp.Pam, id, id, "PAM", ePristup.Povolené)
-                            Next
-                            uow.CommitChanges()
-                        End Using
+                        ' The payroll rights catalogue (run by the payroll data set-up, InicializaciaPam), given to the users and groups
+                        ' as the conversions give new rights (Konverzie.NaplnOpravneniaUzivatelov).
+                        PamOpravnenia.VytvorCiselnikOpravneni(s.AppData)
                         Using uow As New UnitOfWorkSun(s.AppData)
                             For Each u As tUzivatelBase In New XPCollection(Of tUzivatelBase)(uow).ToList()
                                 Opravnenie.InicializujOpravneniaSolo(u, uow)
