@@ -36,26 +36,7 @@ Public Class PamZamestnanecTesty
                             Dim kalendar As New tPlanovacieKalendare(uow) With {.PopisKalendara = "Základný plánovací kalendár", .Zakladny = True}
                             uow.CommitChanges()
                         End Using
-                        ' The payroll rights catalogue (run by the payroll data set-up, InicializaciaPam), given to the users and groups
-                        ' as the conversions give new rights (Konverzie.NaplnOpravneniaUzivatelov).
-                        PamOpravnenia.VytvorCiselnikOpravneni(s.AppData)
-                        Using uow As New UnitOfWorkSun(s.AppData)
-                            For Each u As tUzivatelBase In New XPCollection(Of tUzivatelBase)(uow).ToList()
-                                Opravnenie.InicializujOpravneniaSolo(u, uow)
-                            Next
-                            uow.CommitChanges()
-                        End Using
-                        s.AppData.AktualnyUzivatel.NacitajAktualneOpravnenia()
-                        ' The payroll module is on: its edit forms and windows registered as AplikaciaWinEcoSun and the main window do.
-                        s.AppData.SpolocneAppData.Moduly.Pam = True
-                        MostikyWinEcosun.Instance.MostikPam.InicializujEditForm()
-                        okno.PripravOknaNaMenu()
-                        ' The module item of the main window, as the user clicks it.
-                        Dim modul = okno.BarManagerMdi.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(i) i.Name = "BarHLAVNE_Pam")
-                        Console.WriteLine("Modul: " & modul.Caption)
-                        modul.PerformClick()
-                        Dim menu = Cakaj(Function() TryCast(okno.MenuMain, MenuPAM))
-                        Assert.NotNull(menu)
+                        Dim menu = ZapniPam(s, okno)
                         ' The employee.
                         Dim gridKmen = Otvor(menu, "BarPAMVstupyMzdove", "GridKmenN")
                         Dim zamestnanci = DirectCast(gridKmen.Controls.Find("UPanelGridKmenZamestnanci", True).First(), uPanelGrid)
@@ -104,8 +85,36 @@ Public Class PamZamestnanecTesty
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The payroll module switched on as the program does for an on module (its rights catalogue given to the users, its
+    ''' edit forms and windows registered); the user clicks the main window's PAM module item: its menu comes up.
+    ''' </summary>
+    Friend Shared Function ZapniPam(s As EcoSunStart, okno As frmMDIEcoSunMain) As MenuPAM
+        ' The payroll rights catalogue (run by the payroll data set-up, InicializaciaPam), given to the users and groups
+        ' as the conversions give new rights (Konverzie.NaplnOpravneniaUzivatelov).
+        PamOpravnenia.VytvorCiselnikOpravneni(s.AppData)
+        Using uow As New UnitOfWorkSun(s.AppData)
+            For Each u As tUzivatelBase In New XPCollection(Of tUzivatelBase)(uow).ToList()
+                Opravnenie.InicializujOpravneniaSolo(u, uow)
+            Next
+            uow.CommitChanges()
+        End Using
+        s.AppData.AktualnyUzivatel.NacitajAktualneOpravnenia()
+        ' The payroll module is on: its edit forms and windows registered as AplikaciaWinEcoSun and the main window do.
+        s.AppData.SpolocneAppData.Moduly.Pam = True
+        MostikyWinEcosun.Instance.MostikPam.InicializujEditForm()
+        okno.PripravOknaNaMenu()
+        ' The module item of the main window, as the user clicks it.
+        Dim modul = okno.BarManagerMdi.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(i) i.Name = "BarHLAVNE_Pam")
+        Console.WriteLine("Modul: " & modul.Caption)
+        modul.PerformClick()
+        Dim menu = Cakaj(Function() TryCast(okno.MenuMain, MenuPAM))
+        Assert.NotNull(menu)
+        Return menu
+    End Function
+
     ''' <summary>Clicks the item of the PAM menu as the user does; the window of the given type comes up.</summary>
-    Private Shared Function Otvor(menu As MenuPAM, polozka As String, typOkna As String) As Form
+    Friend Shared Function Otvor(menu As MenuPAM, polozka As String, typOkna As String) As Form
         menu.BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(i) i.Name = polozka).PerformClick()
         Dim f As Form = Cakaj(Function() Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x.GetType.Name = typOkna))
         Assert.True(f IsNot Nothing, typOkna & " did not open from " & polozka)
@@ -128,7 +137,7 @@ Public Class PamZamestnanecTesty
     End Sub
 
     ''' <summary>Types a value into the form's editor and leaves it (the binding writes it to the record).</summary>
-    Private Shared Sub Zadaj(f As Form, meno As String, hodnota As Object)
+    Friend Shared Sub Zadaj(f As Form, meno As String, hodnota As Object)
         Dim editor = DirectCast(f.Controls.Find(meno, True).First(), DevExpress.XtraEditors.BaseEdit)
         editor.EditValue = hodnota
         For Each b As Binding In editor.DataBindings
@@ -137,7 +146,7 @@ Public Class PamZamestnanecTesty
     End Sub
 
     ''' <summary>Lets the window's messages run until podmienka gives something (up to a minute).</summary>
-    Private Shared Function Cakaj(Of T As Class)(podmienka As Func(Of T)) As T
+    Friend Shared Function Cakaj(Of T As Class)(podmienka As Func(Of T)) As T
         Dim koniec = Date.Now.AddSeconds(60)
         Do
             Dim v = podmienka()
