@@ -315,7 +315,7 @@ Namespace EcoSun.Win.Fenrevel
             If Not AplikaciaDataEcoSun.Nastavenia.Global.FenrevelModulyVyrCisla Then Return True
             If Not ParagonPolozka.SkladKarta.Katalog.MaVyrobneCisla Then Return True
 
-            Dim win = New FenrevelMala.OMWinVyrobneCisla.EditVyrobneCisla(Me.AplikaciaWin, ParagonPolozka, False)
+            Dim win = New EditVyrobneCisla(Me.AplikaciaWin, ParagonPolozka, False)
             win.NastavReadOnlyPrvky(Fw.Win.EditMod.Insert)
             Return win.ShowDialogSun(Me) = DialogResult.OK
         End Function

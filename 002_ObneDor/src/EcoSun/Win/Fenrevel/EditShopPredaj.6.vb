@@ -351,19 +351,19 @@ Partial Public Class EditShopPredaj
         pCriteriaSklad = Panel?.VratCriteriaPovoleneSklady()
 
         xpcSklady = New XPCollectionSun(Of tSklad)(Uow, pCriteriaSklad)
-        xpcSklady.Sorting = New SortingCollection(New SortProperty(tSklad.FldCislo, DevExpress.Xpo.DB.SortingDirection.Ascending))
+        xpcSklady.Sorting = New SortingCollection(New SortProperty(NameOf(tSklad.Cislo), DevExpress.Xpo.DB.SortingDirection.Ascending))
 
         ' GetDate drops the time part, so a rate whose validity ends today is still offered.
-        xpcDphSadzby = New XPCollectionSun(Of tDphSadzba)(Uow, CriteriaOperator.Parse(String.Format("(GetDate({0}) <= ?) And (GetDate({1}) >= ?)", tDphSadzba.FldPlatnostOd, tDphSadzba.FldPlatnostDo), Date.Today, Date.Today))
+        xpcDphSadzby = New XPCollectionSun(Of tDphSadzba)(Uow, CriteriaOperator.Parse(String.Format("(GetDate({0}) <= ?) And (GetDate({1}) >= ?)", NameOf(tDphSadzba.PlatnostOd), NameOf(tDphSadzba.PlatnostDo)), Date.Today, Date.Today))
 
         pbDphSadzba.DphButton.Enabled = False
 
         pbLookUpEditPolozkaMJ.Properties.DisplayMember = "MJ.Kod"
         pbLookUpEditPolozkaMJ.Properties.ValueMember = "MJ"
 
-        pbLookUpEditPolozkaMJ.Properties.Columns.Add(New DevExpress.XtraEditors.Controls.LookUpColumnInfo(tPolozkaKarty.FldMJ & "." & tMJ.FldKod, "Kód"))
+        pbLookUpEditPolozkaMJ.Properties.Columns.Add(New DevExpress.XtraEditors.Controls.LookUpColumnInfo(NameOf(MJPVforList.MJ) & "." & NameOf(tMJ.Kod), "Kód"))
 
-        SpolFun.BindXpoGridLookup(pbGridLookUpEditXnoSklad, tSklad.FldCisloNazov, xpcSklady, "Sklad!", New String() {tSklad.FldCislo, tSklad.FldNazov}, Nothing, 0, "")
+        SpolFun.BindXpoGridLookup(pbGridLookUpEditXnoSklad, NameOf(tSklad.CisloNazov), xpcSklady, "Sklad!", New String() {NameOf(tSklad.Cislo), NameOf(tSklad.Nazov)}, Nothing, 0, "")
 
         pbGridViewPolozky.Columns("TypPolozkyObrazok").ColumnEdit = New DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit
 
@@ -373,7 +373,7 @@ Partial Public Class EditShopPredaj
             pSklad = Uow.GetObjectByKey(Of tSklad)(AplikaciaDataEcoSun.Nastavenia.UzivatelShop.Sklad.Oid)
         End If
 
-        If pSklad Is Nothing Then pSklad = Uow.FindObject(Of tSklad)(CriteriaOperator.Parse(String.Format("{0} = ?", tSklad.FldCislo), AplikaciaDataEcoSun.Nastavenia.PocitacShop.SkladPredvoleny))
+        If pSklad Is Nothing Then pSklad = Uow.FindObject(Of tSklad)(CriteriaOperator.Parse(String.Format("{0} = ?", NameOf(tSklad.Cislo)), AplikaciaDataEcoSun.Nastavenia.PocitacShop.SkladPredvoleny))
 
         ' A preferred warehouse outside the allowed list is dropped, so the user never starts in a
         ' warehouse they may not use.
@@ -410,7 +410,7 @@ Partial Public Class EditShopPredaj
 
             ' Card search only offers cards of the chosen warehouse that pass the invalid-card
             ' filter.
-            pCriteriaKarta = CriteriaOperator.Parse(String.Format("{0}.{1} = ?", tKarta.FldSklad, tSklad.FldOid), pSklad.Oid)
+            pCriteriaKarta = CriteriaOperator.Parse(String.Format("{0}.{1} = ?", NameOf(tKarta.Sklad), NameOf(tSklad.Oid)), pSklad.Oid)
             pCriteriaKarta = pCriteriaKarta And DajCriteriaNeplatnaKarta()
 
             pQueryHelper = New QueryHelper(New XPQuery(Of tKarta)(Uow), pCriteriaKarta, "New(Oid)", "", "")
