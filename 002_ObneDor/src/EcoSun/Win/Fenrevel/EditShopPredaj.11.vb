@@ -444,7 +444,7 @@ Partial Public Class EditShopPredaj
 
     Private Function BlocekPredajZaKartu(ByVal pKarta As tKarta) As Decimal
         ' Sums Vydaj of all items for this card. Returns 0 when there are none.
-        Dim vydaj = (From pol As tParagonPol In Paragon.Polozky.OfType(Of tParagonPol)() Where pol.Karta Is pKarta).Sum(Function(x) x.Vydaj)
+        Dim vydaj = (From pol As tParagonPol In Paragon.Polozky.OfType(Of tParagonPol)() Where pol.SkladKarta Is pKarta).Sum(Function(x) x.Vydaj)
         Return vydaj
     End Function
 

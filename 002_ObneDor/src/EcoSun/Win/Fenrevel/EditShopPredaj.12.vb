@@ -346,7 +346,7 @@ Partial Public Class EditShopPredaj
             End If
 
             ' The serial number match ignores case.
-            If Paragon.Polozky.Cast(Of tParagonPol)().Where(Function(c) c.TypPolozky = tParagonPol.eTypPolozky.StornoPredaj AndAlso c.SkladKarta.PKarta = ParagonPolozka.SkladKarta.Oid AndAlso c.VyrobneCislo.ToUpper = ParagonPolozka.VyrobneCislo.ToUpper AndAlso c.CenaDph = ParagonPolozka.CenaDph).Count > 1 Then
+            If Paragon.Polozky.Cast(Of tParagonPol)().Where(Function(c) c.TypPolozky = tParagonPol.eTypPolozky.StornoPredaj AndAlso c.SkladKarta.Oid = ParagonPolozka.SkladKarta.Oid AndAlso c.VyrobneCislo.ToUpper = ParagonPolozka.VyrobneCislo.ToUpper AndAlso c.CenaDph = ParagonPolozka.CenaDph).Count > 1 Then
                 Info.Vystraha("Tento kupón je už na bločku použitý!")
                 Return False
             End If

@@ -133,7 +133,7 @@ Partial Public Class EditShopPredaj
         ' wins, so a layout control with a larger TabIndex beats a closer earlier control. The
         ' given control also qualifies if it is in the list. Returns Nothing when no control
         ' matches.
-        Dim vyb = (From c In Me.ZoznamPrvkovPoPoradi Where (c.TabIndex <= podlaPrvku.TabIndex OrElse TypeOf (c) Is bLayoutControl) AndAlso TypeOf (c) IsNot bGridControl AndAlso TypeOf (c) IsNot bGridView).OrderByDescending(Function(c) c.TabIndex).FirstOrDefault()
+        Dim vyb = (From c In Me.ZoznamPrvkovPoPoradi Where (c.TabIndex <= podlaPrvku.TabIndex OrElse TypeOf (c) Is bLayoutControl) AndAlso TypeOf (c) IsNot bGridControl AndAlso TypeOf CObj(c) IsNot bGridView).OrderByDescending(Function(c) c.TabIndex).FirstOrDefault()
         Return vyb
     End Function
 
@@ -280,7 +280,7 @@ Partial Public Class EditShopPredaj
         If AplikaciaDataEcoSun.Nastavenia.GlobalShop.NezobrazovatNeplatneKartyPriVybere Then
             ' When the setting is on, cards whose PlatnostKarty equals 1 are filtered out of the
             ' choice. Returning Nothing means no filter is applied.
-            Return DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} <> {1}", NameOf(Data.tZakaznickaKarta.PlatnostKarty), 1))
+            Return DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} <> {1}", NameOf(tKarta.PlatnostKarty), 1))
         Else
             Return Nothing
         End If

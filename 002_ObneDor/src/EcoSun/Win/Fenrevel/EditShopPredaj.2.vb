@@ -99,7 +99,7 @@ Partial Public Class EditShopPredaj
                     ' default Color value.
                     Select Case Value
                         Case eOknoMod.Prijem
-                            Me.pbBarButtonItemZakaznickaKarta.Enabled = False
+                            Me.pbBarStaticItemZakaznickaKarta.Enabled = False
                             Me.pbBarButtonItemVyhladajRadu.Enabled = False
                             Me.pbBarButtonItemRowZlavaMnozstevna.Enabled = True
                             Me.pbBarButtonItemRowZlavaPolozkovaVsetkyZrusit.Enabled = True
@@ -111,7 +111,7 @@ Partial Public Class EditShopPredaj
                             ' item panel in light yellow.
                             zFarbaPozadiaFormovSekcii = Color.FromArgb(Me.BackColor.ToArgb())
                         Case eOknoMod.Prodej
-                            Me.pbBarButtonItemZakaznickaKarta.Enabled = True
+                            Me.pbBarStaticItemZakaznickaKarta.Enabled = True
                             Me.pbBarButtonItemVyhladajRadu.Enabled = True
                             Me.pbBarButtonItemRowZlavaMnozstevna.Enabled = False
                             Me.pbBarButtonItemRowZlavaPolozkovaVsetkyZrusit.Enabled = False
@@ -121,7 +121,7 @@ Partial Public Class EditShopPredaj
                             Me.pbBarButtonItemSummaryMedzisucet.Enabled = True
                             zFarbaPozadiaFormovSekcii = Color.FromArgb(Me.BackColor.ToArgb())
                         Case eOknoMod.Storno
-                            Me.pbBarButtonItemZakaznickaKarta.Enabled = False
+                            Me.pbBarStaticItemZakaznickaKarta.Enabled = False
                             Me.pbBarButtonItemVyhladajRadu.Enabled = False
                             Me.pbBarButtonItemRowZlavaMnozstevna.Enabled = False
                             Me.pbBarButtonItemRowZlavaPolozkovaVsetkyZrusit.Enabled = False

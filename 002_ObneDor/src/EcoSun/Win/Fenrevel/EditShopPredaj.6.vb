@@ -429,7 +429,7 @@ Partial Public Class EditShopPredaj
 #End Region
 
     Private Sub NastavitVyhladavanie()
-        AplikaciaWinEcoSun.OtvorNastavenia(tNastavenia.eSekcia.OasisVyhladavanie, Me)
+        AplikaciaWinEcoSun.OtvorNastavenia(1305, Me)
     End Sub
 
 

@@ -525,7 +525,7 @@ Partial Public Class EditShopPredaj
         End If
         If AplikaciaDataEcoSun.SpolocneAppData.Pelmevex Then
             If Paragon.MarzaPoZlave <> 0 AndAlso
-            Not AplikaciaDataEcoSun.AktualnyUzivatel.Pristup("VidietMarzu") = eStav.Nepovoleny Then
+            Not AplikaciaDataEcoSun.AktualnyUzivatel.Pristup("VidietMarzu") = ePristup.Nepovoleny Then
                 ' The margin replaces any seller text. It appears only when it is nonzero and the
                 ' user is not denied VidietMarzu.
                 Text = $"Marža: {Paragon.MarzaPoZlave:c2} ({Paragon.PercentoMarzePoZlave:n1}%)"

@@ -215,9 +215,9 @@ Partial Public Class EditShopPredaj
 
         For Each LMaskaEAN In LMaskyEAN
             Dim LPrefixMaskyEAN As String = DajPrefixMaskyEAN(LMaskaEAN)
-            If LPrefixMaskyEAN.IsEmpty Then Throw New Exception(VlastneErrory.ZobrazPozorNamiestoErrorASchovajStacktrace & $"Maska hmotnosti v EAN ""{LMaskaEAN}"" musí mať číselný prefix (Nastavenia -> SHOP -> Špeciálne -> ""Maska hmotnosti v EAN"")")
+            If LPrefixMaskyEAN.IsEmpty Then Throw New Exception(GlobalDataError.VlastneErrory.ZobrazPozorNamiestoErrorASchovajStacktrace & $"Maska hmotnosti v EAN ""{LMaskaEAN}"" musí mať číselný prefix (Nastavenia -> SHOP -> Špeciálne -> ""Maska hmotnosti v EAN"")")
             For Each LPrefixMasky As String In LPrefixyMasiekEAN
-                If LPrefixMaskyEAN.StartsWith(LPrefixMasky) OrElse LPrefixMasky.StartsWith(LPrefixMaskyEAN) Then Throw New InvalidOperationException(VlastneErrory.ZobrazPozorNamiestoErrorASchovajStacktrace & $"Prefixy Masiek hmotností v EAN masiek sa prekrývajú: ""{LPrefixMasky}"" a ""{LPrefixMaskyEAN}. Masky musia mať unikátne prefixy (Nastavenia -> SHOP -> Špeciálne -> ""Maska hmotnosti v EAN"")")
+                If LPrefixMaskyEAN.StartsWith(LPrefixMasky) OrElse LPrefixMasky.StartsWith(LPrefixMaskyEAN) Then Throw New InvalidOperationException(GlobalDataError.VlastneErrory.ZobrazPozorNamiestoErrorASchovajStacktrace & $"Prefixy Masiek hmotností v EAN masiek sa prekrývajú: ""{LPrefixMasky}"" a ""{LPrefixMaskyEAN}. Masky musia mať unikátne prefixy (Nastavenia -> SHOP -> Špeciálne -> ""Maska hmotnosti v EAN"")")
             Next
             LPrefixyMasiekEAN.Add(LPrefixMaskyEAN)
         Next

@@ -37,7 +37,7 @@ Namespace EcoSun.Win.Fenrevel
             If polBezUprav.TypPolozky = tParagonPol.eTypPolozky.DPH_Uprava _
                Or polBezUprav.TypPolozky = tParagonPol.eTypPolozky.Zrusena Then
             Else
-               Dim kandida = From sku As tZakaznickaKartaTypSkupina In CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKarta.Typ.Skupiny
+               Dim kandida = From sku As tZakaznickaKartaTypSkupina In CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKarta.Typ.Skupiny.Cast(Of tZakaznickaKartaTypSkupina)()
                              Where sku.ObsahujeSkupinu(polBezUprav.SkladKarta.Katalog.KartaSkupina)
                              Select sku
                TypSkupiny = kandida.FirstOrDefault
@@ -61,23 +61,23 @@ Namespace EcoSun.Win.Fenrevel
                ' Items whose catalog entry has NieZlavy set are left out, unless the shop setting
                ' allows discounts on them anyway.
                If polBezUprav.SkladKarta.Katalog.NieZlavy _
-                     AndAlso MyBase.AplikaciaDataSelneRix.Nastavenia.PocitacShop.UplatnitZlavyAjNaPolKdeKartaMaZapnuteNeuplatnovatZlavy = False Then
+                     AndAlso MyBase.AplikaciaDataEcoSun.Nastavenia.PocitacShop.UplatnitZlavyAjNaPolKdeKartaMaZapnuteNeuplatnovatZlavy = False Then
                Else
-                  Dim kandida = From sku As tZakaznickaKartaTypSkupina In CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKarta.Typ.Skupiny
+                  Dim kandida = From sku As tZakaznickaKartaTypSkupina In CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKarta.Typ.Skupiny.Cast(Of tZakaznickaKartaTypSkupina)()
                                 Where sku.ObsahujeSkupinu(polBezUprav.SkladKarta.Katalog.KartaSkupina)
                                 Select sku
                   TypSkupiny = kandida.FirstOrDefault
                   If TypSkupiny Is Nothing Then Continue For
-                  CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKartaKumulovanePolozky += (polBezUprav.CenaDph - SelneRix.Data.PrepoctyOasis.VypocitajZlavuNaCene(polBezUprav.CenaDph, TypSkupiny.Percento, 2)) * polBezUprav.Vydaj
+                  CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKartaKumulovanePolozky += (polBezUprav.CenaDph - PrepoctyOasis.VypocitajZlavuNaCene(polBezUprav.CenaDph, TypSkupiny.Percento, 2)) * polBezUprav.Vydaj
                End If
             End If
          Next
 
-         If MyBase.AplikaciaDataSelneRix.Nastavenia.GlobalShop.ZlavaZakaznickeKartyMaxPercUhrady > 0 Then
+         If MyBase.AplikaciaDataEcoSun.Nastavenia.GlobalShop.ZlavaZakaznickeKartyMaxPercUhrady > 0 Then
             ' This caps the cumulative discount at a percentage of the remaining total. For
             ' example, 80.00 with 50 gives 40.00, and AwayFromZero rounds 33.335 to 33.34. A
             ' setting of 0 or less removes the cap.
-            ObratZlava = Math.Round(SumaBezDarceka * (MyBase.AplikaciaDataSelneRix.Nastavenia.GlobalShop.ZlavaZakaznickeKartyMaxPercUhrady / 100), 2, MidpointRounding.AwayFromZero)
+            ObratZlava = Math.Round(SumaBezDarceka * (MyBase.AplikaciaDataEcoSun.Nastavenia.GlobalShop.ZlavaZakaznickeKartyMaxPercUhrady / 100), 2, MidpointRounding.AwayFromZero)
          Else
             ObratZlava = SumaBezDarceka
          End If
@@ -85,8 +85,8 @@ Namespace EcoSun.Win.Fenrevel
          If ObratZlava = 0 Then Exit Sub
          ' The minimum credit is checked against the whole claim, not the capped amount. A claim
          ' below the minimum offers nothing even if a discount was computed.
-         If MyBase.AplikaciaDataSelneRix.Nastavenia.GlobalShop.ZlavaZakaznickeKartyMinimalnyKredit > 0 Then
-            If CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKartaNarok < MyBase.AplikaciaDataSelneRix.Nastavenia.GlobalShop.ZlavaZakaznickeKartyMinimalnyKredit Then Exit Sub
+         If MyBase.AplikaciaDataEcoSun.Nastavenia.GlobalShop.ZlavaZakaznickeKartyMinimalnyKredit > 0 Then
+            If CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKartaNarok < MyBase.AplikaciaDataEcoSun.Nastavenia.GlobalShop.ZlavaZakaznickeKartyMinimalnyKredit Then Exit Sub
          End If
          If Info.Yn(String.Format("Zákazník {0} má nárok na kumulovanú zľavu {1:C2}, uplatniť ju teraz?", CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKarta.OsobaOrganizacia, ObratZlava)) = False Then Exit Sub
 
@@ -116,7 +116,7 @@ Namespace EcoSun.Win.Fenrevel
          Dim PocetDarcekov As Integer = DostupneDarceky.Count
          If PocetDarcekov = 0 Then Exit Sub
 
-         Dim ZobrazOtazku As Boolean = CType(MyBase.AplikaciaDataSelneRix.SpolocneAppDataSelneRix, Fw.Data.SpolocneAppData).Tormero
+         Dim ZobrazOtazku As Boolean = CType(MyBase.AplikaciaDataEcoSun.SpolocneAppDataEcoSun, Fw.Data.SpolocneAppData).Tormero
 
          If Info.Yn(ZobrazOtazku, String.Format("Zákazník {0} má nárok na darček v bodovej hodnote {1:N0}, vybrať darček teraz?", CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKarta.OsobaOrganizacia, CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKartaNarok)) Then
             darcek = Me.VratKartaDarcek(CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKartaNarok)
@@ -128,7 +128,7 @@ Namespace EcoSun.Win.Fenrevel
          ' For gifts the latch holds the catalog point value, not a currency amount.
          CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKartaUplatnene = darcek.Katalog.BodovaHodnota
 
-         Dim polDarcek As New tParagonPol(CType(Me.Paragon, Data.XpoSelneRix).Uow)
+         Dim polDarcek As New tParagonPol(CType(Me.Paragon, XpoSelneRix).Uow)
          polDarcek.Paragon = Me.Paragon
          polDarcek.TypPolozky = tParagonPol.eTypPolozky.Bezna
          polDarcek.Poradie = Me.VratPoradiePolozkaNova(polDarcek)
@@ -168,13 +168,13 @@ Namespace EcoSun.Win.Fenrevel
                   Or ParagonPol.TypPolozky = tParagonPol.eTypPolozky.Zrusena Then
             Else
 
-               Dim kandida = From sku As tZakaznickaKartaTypSkupina In CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKarta.Typ.Skupiny
+               Dim kandida = From sku As tZakaznickaKartaTypSkupina In CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKarta.Typ.Skupiny.Cast(Of tZakaznickaKartaTypSkupina)()
                              Where sku.ObsahujeSkupinu(ParagonPol.SkladKarta.Katalog.KartaSkupina)
                              Select sku
                TypSkupiny = kandida.FirstOrDefault
                If TypSkupiny Is Nothing Then Continue For
                If ParagonPol.MaMoznostZlavy Then
-                  SumaTejto = (ParagonPol.CenaDph - SelneRix.Data.PrepoctyOasis.VypocitajZlavuNaCene(ParagonPol.CenaDph, TypSkupiny.Percento, 6)) * ParagonPol.Vydaj
+                  SumaTejto = (ParagonPol.CenaDph - PrepoctyOasis.VypocitajZlavuNaCene(ParagonPol.CenaDph, TypSkupiny.Percento, 6)) * ParagonPol.Vydaj
                   ' Items whose discounted amount is zero are not collected. Each receipt item is
                   ' visited once, so the dictionary key cannot repeat.
                   If SumaTejto <> 0 Then hladaj.Add(ParagonPol, New Tuple(Of Decimal, Decimal)(TypSkupiny.Percento, SumaTejto))
@@ -323,7 +323,7 @@ Namespace EcoSun.Win.Fenrevel
          ' processing mode leaves it untouched.
          Select Case Me.SpracovanieDoklad
             Case eSpracovanieDoklad.Desiatka
-               Me.Fiscal.FakturaSaldoPridat(CType(Me.EditDoklad, tDokladVE), CType(Me.Paragon, Data.XpoSelneRix))
+               Me.Fiscal.FakturaSaldoPridat(CType(Me.EditDoklad, tDokladVE), CType(Me.Paragon, XpoSelneRix))
             Case eSpracovanieDoklad.Uhrada
                Me.Fiscal.FakturaSaldoUhradaHotovostna(Me.EditDoklad, Me.Paragon)
             Case Else
