@@ -13,6 +13,8 @@ Public Class AnimaciaControls
         VelmiPomaly
         VelmiRychlo
         Okamzite
+        ' s17g002w: the frame interval 002's EditShopPredaj.6 sets for its grid (250 ticks)
+        Ticks250
     End Enum
 
 
@@ -33,6 +35,7 @@ Public Class AnimaciaControls
                 Case eRychlost.VelmiPomaly : Rychlost = 50000
                 Case eRychlost.VelmiRychlo : Rychlost = 1000
                 Case eRychlost.Okamzite : Rychlost = 1
+                Case eRychlost.Ticks250 : Rychlost = 250
             End Select
             ' Transitions is looked up by Prvok, so this setter works only after Inicializacia has
             ' added the transition.

@@ -293,6 +293,9 @@ Public Enum eCharakterKarty
     <System.ComponentModel.Browsable(False)> Material = 49
     ' s15g002p: the other data version's catalogue character 002's ImportIne_ZalvivelCsv gives the catalogues of its consignment cards
     <System.ComponentModel.Browsable(False)> Katalogova = 50
+    ' s17g002w: names of the other version 002's shop sale windows use; hidden, next free values
+    <System.ComponentModel.Browsable(False)> Bezny = 51
+    <System.ComponentModel.Browsable(False)> Poistka = 52
 End Enum
 
 #End Region
@@ -586,6 +589,9 @@ Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu
     <System.ComponentModel.Browsable(False)> PS = 114
     <System.ComponentModel.Browsable(False)> Su = 115
     <System.ComponentModel.Browsable(False)> SS = 116
+    ' s17g002w: names of the other version 002's shop sale windows use; hidden, next free values
+    <System.ComponentModel.Browsable(False)> Komentar = 117
+    <System.ComponentModel.Browsable(False)> SkladovyPodIndex = 118
 End Enum
 
 ''' <summary>

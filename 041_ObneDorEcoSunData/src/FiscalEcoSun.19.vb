@@ -41,11 +41,18 @@ Partial Public Class FiscalEcoSun
         <System.ComponentModel.Browsable(False)> Obvofen = 10
         <System.ComponentModel.Browsable(False)> Hybrid = 11
         <System.ComponentModel.Browsable(False)> Hybrid2 = 12
+        ' s17g002w: names of the other version 002's shop sale windows use; hidden, next free values (no driver of these kinds in the build)
+        <System.ComponentModel.Browsable(False)> FPrint_TT21F = 13
+        <System.ComponentModel.Browsable(False)> RemoteFiscal = 14
+        <System.ComponentModel.Browsable(False)> THERMAL_PRINTER_ext = 15
+        <System.ComponentModel.Browsable(False)> Casio2000VZ = 16
     End Enum
 
     Public Enum eEmulatorRezim
         SK
         CZ
+        ' s17g002w: names of the other version 002's shop sale windows use; hidden, next free values (the pilot mode skips the receipt-sum prompts)
+        <System.ComponentModel.Browsable(False)> Pilot = 2
     End Enum
 
     ''' <summary>
@@ -72,6 +79,8 @@ Partial Public Class FiscalEcoSun
         <Description("Sonet ECR2")>
         <OrderByValue(2)>
         SonetECR2 = 2
+        ' s17g002w: names of the other version 002's shop sale windows use; hidden, next free values
+        <System.ComponentModel.Browsable(False)> eshop = 3
     End Enum
 
     ''' <summary>

@@ -66,4 +66,6 @@ Public Enum eSaldoAgenda
     BankaMinus = -17
     MajetokNeskladoveho = 18
     MajetokNeskladovehoMinus = -18
+    ' s17g002w: names of the other version 002's shop sale windows use; hidden, next free values (the shop's deposit ledger)
+    <System.ComponentModel.Browsable(False)> FenrevelZalohyPredaj = 19
 End Enum

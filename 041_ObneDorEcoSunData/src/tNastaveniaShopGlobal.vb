@@ -675,6 +675,16 @@ Public Class tNastaveniaShopGlobal
         ' Names another version of the program uses (014 r5f callers).
         BuducaSpotreba = 11
         KreditPolicaj = 12
+        ' s17g002w: names of the other version 002's shop sale windows use; hidden, next free values
+        <System.ComponentModel.Browsable(False)> OkamzitaNaUplatnenie = 13
+        <System.ComponentModel.Browsable(False)> OkamzitaNaOund = 14
+        <System.ComponentModel.Browsable(False)> ZakazVklad = 15
+        <System.ComponentModel.Browsable(False)> Statická = 16
+        <System.ComponentModel.Browsable(False)> ObratovaZlava = 17
+        <System.ComponentModel.Browsable(False)> ObratovaZlavaPasca = 18
+        <System.ComponentModel.Browsable(False)> Vernostna = 19
+        <System.ComponentModel.Browsable(False)> Sumbalicek = 20
+        <System.ComponentModel.Browsable(False)> SumKarta = 21
     End Enum
 
     ''' <summary>

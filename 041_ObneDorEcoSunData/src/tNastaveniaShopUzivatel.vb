@@ -44,6 +44,14 @@ Public Class tNastaveniaShopUzivatel
         <HladanieTabulkaStlpec("Katalog.KatalogoveCislo")>
         <DescriptionEN("Catalogue number")>
         KatalogoveCislo = 5
+        ' s17g002w: names of the other version 002's shop sale windows use; hidden, next free values
+        <System.ComponentModel.Browsable(False)> NacitatPocetKusov = 6
+        <System.ComponentModel.Browsable(False)> VydajovyPocetKusov = 7
+        <System.ComponentModel.Browsable(False)> SkladovePMJ = 8
+        <System.ComponentModel.Browsable(False)> VRK = 9
+        <System.ComponentModel.Browsable(False)> Modul4 = 10
+        <System.ComponentModel.Browsable(False)> Objednavacie = 11
+        <System.ComponentModel.Browsable(False)> Popis = 12
     End Enum
 
     Public Const constDefaultHladanie As String = "0-1;1-1;2-1;3-1;4-1;5-0"

@@ -1853,6 +1853,8 @@ Public Class tParagon
 		Oasis = 2
 		<Description("FiskalPro")>
 		FiskalPro = 10
+		' s17g002w: names of the other version 002's shop sale windows use; hidden, next free values
+		<System.ComponentModel.Browsable(False)> FAIS = 30
 		' Read by 021's analytics (receipts of this origin left out); no receipt here has it: the value matches none.
 		eNeuhrdzujPoloz = -1
 		' Named by 014's uPanelGridSaldo.4 (r5d).
@@ -1867,6 +1869,8 @@ Public Class tParagon
 		Normalna = 1
 		<Description("Úhrada faktúry")>
 		UhradaFaktury = 2
+		' s17g002w: names of the other version 002's shop sale windows use; hidden, next free values
+		<System.ComponentModel.Browsable(False)> BlocekVratParagonu = 3
 		' Named by 014's uPanelGridSaldo.4 (r5d).
 		<Description("Paragón v pokladni")>
 		ParagonPokladna = 20

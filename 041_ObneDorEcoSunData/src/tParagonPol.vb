@@ -833,6 +833,32 @@ Public Class tParagonPol
         Kupon
         <Description("Záloha")>
         Zaloha
+        ' s17g002w: names of the other version 002's shop sale windows use; hidden, next free values (stored: keep the numbers)
+        <System.ComponentModel.Browsable(False)> Skryta = 13
+        <System.ComponentModel.Browsable(False)> ZlavaPolozkou = 14
+        <System.ComponentModel.Browsable(False)> PreIndividZlavu = 15
+        <System.ComponentModel.Browsable(False)> StornoPredaj = 16
+        <System.ComponentModel.Browsable(False)> VratenyKupon = 17
+        <System.ComponentModel.Browsable(False)> StornoPolozka = 18
+        <System.ComponentModel.Browsable(False)> ZlavaPolozkova = 19
+        <System.ComponentModel.Browsable(False)> PredavkaDiskContaLPPrevaz = 20
+        <System.ComponentModel.Browsable(False)> Katalog = 21
+        <System.ComponentModel.Browsable(False)> DefinicnaKarta = 22
+        <System.ComponentModel.Browsable(False)> Reko = 23
+        <System.ComponentModel.Browsable(False)> ZlavaNaProdukty = 24
+        <System.ComponentModel.Browsable(False)> VratenyEgalMaterial = 25
+        <System.ComponentModel.Browsable(False)> CisloPonuky = 26
+        <System.ComponentModel.Browsable(False)> Mimoriadny = 27
+        <System.ComponentModel.Browsable(False)> Sek = 28
+        <System.ComponentModel.Browsable(False)> NezdaneniePDP = 29
+        <System.ComponentModel.Browsable(False)> NeznamyTovar = 30
+        <System.ComponentModel.Browsable(False)> RegistrovanyTovar = 31
+        <System.ComponentModel.Browsable(False)> FixZlava = 32
+        <System.ComponentModel.Browsable(False)> Servis = 33
+        <System.ComponentModel.Browsable(False)> Obal = 34
+        <System.ComponentModel.Browsable(False)> Batoh = 35
+        <System.ComponentModel.Browsable(False)> Predplatne = 36
+        <System.ComponentModel.Browsable(False)> DPH_Uprava = 37
         ''' <summary>
         ''' Enum values are stored as integers, so existing numbers must not change. NormalnaStorno
         ''' keeps 101 apart from the sequential ones.

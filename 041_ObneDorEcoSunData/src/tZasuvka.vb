@@ -188,6 +188,13 @@ Public Class tZasuvka
         <Description("Výber tržby")> VyberTrzba
         <Description("Výber tržby - bezhotovostné platby")> VyberTrzbaBezhotovost
         <Description("Tržba")> Trzba
+        ' s17g002w: names of the other version 002's shop sale windows use; hidden, next free values
+        <System.ComponentModel.Browsable(False)> VklademZPokladne = 7
+        <System.ComponentModel.Browsable(False)> MalaPokladna = 8
+        <System.ComponentModel.Browsable(False)> PrevodHotovosti = 9
+        <System.ComponentModel.Browsable(False)> VyberNaLoteriu = 10
+        <System.ComponentModel.Browsable(False)> VkladZLoterie = 11
+        <System.ComponentModel.Browsable(False)> VyberNaVklady = 12
 
         ''' <summary>
         ''' Values 21 to 24 are declared out of numeric order, with 24 before 23. Only the

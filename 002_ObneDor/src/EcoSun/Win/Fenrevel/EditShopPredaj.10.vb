@@ -190,13 +190,13 @@ Partial Public Class EditShopPredaj
 			' Only Standard items are compared, against the average price for the current calendar
 			' month. The loop keeps going after a refusal, so every below-cost item gets its own
 			' warning.
-			If AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.PredajPodCenu <> ePredajPodCenu.BezKontroly AndAlso p.TypPolozky = tParagonPol.eTypPolozky.Standard Then
+			If AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.PredajPodCenu <> ePredajPodCenu.Povolený AndAlso p.TypPolozky = tParagonPol.eTypPolozky.Normalna Then
 				Dim priemerZaObdobie = p.SkladKarta.Katalog.PriemernaCenaZaObdobie(Date.Now.Month)
 				If p.Cena_mj < priemerZaObdobie Then
-					If AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.PredajPodCenu = ePredajPodCenu.Zakazany Then
+					If AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.PredajPodCenu = ePredajPodCenu.Zakázaný Then
 						ObneDor.Fw.Win.Info.Vystraha(String.Format("Cena položky ""{0}"" je menšia ako priemerná skladová cena {1:n2}!", p.SkladKarta.Katalog.CisloNazov, priemerZaObdobie))
 						bezpredaja = True
-					ElseIf AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.PredajPodCenu = ePredajPodCenu.SPotvrdenim Then
+					ElseIf AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.PredajPodCenu = ePredajPodCenu.NaOtázku Then
 						If Not ObneDor.Fw.Win.Info.Yn(String.Format("Cena položky ""{0}"" je menšia ako priemerná skladová cena {1:n2}!", p.SkladKarta.Katalog.CisloNazov, priemerZaObdobie), "Pokračovať v predaji?") Then
 							bezpredaja = True
 						End If

@@ -81,11 +81,11 @@ Partial Public Class EditShopPredaj
             ' types other than these two leave Vysledok_FiscalTlacBloku False, so the method exits
             ' below.
             Select Case Paragon.TypHlavicky
-                Case Data.tParagon.eTypHlavicky.Zakladna
+                Case Data.tParagon.eTypHlavicky.Normalna
                     Fiscal.ParagonZahodit()
                     Vysledok_FiscalTlacBloku = Fiscal.ParagonVytvorit()
                     Paragon.EfoxID = Fiscal.Paragon_ID
-                Case Data.tParagon.eTypHlavicky.UctovnaZaloha
+                Case Data.tParagon.eTypHlavicky.UhradaFaktury
                     Fiscal.ParagonUhradaFaMultiZahodit()
                     Vysledok_FiscalTlacBloku = Fiscal.ParagonUhradaFaMultiVytvorit()
                     Paragon.EfoxID = Fiscal.ParagonUhradaFa_ID
@@ -347,7 +347,7 @@ Partial Public Class EditShopPredaj
 
 
     Private Function BlocekZlavaIndividualnaVratPolozky() As List(Of tParagonPol)
-        Return (From pol As tParagonPol In Paragon.Polozky.OfType(Of tParagonPol)() Where pol.TypPolozky = tParagonPol.eTypPolozky.PreIndividZlavu Or pol.TypPolozky = tParagonPol.eTypPolozky.IndividZlava).ToList()
+        Return (From pol As tParagonPol In Paragon.Polozky.OfType(Of tParagonPol)() Where pol.TypPolozky = tParagonPol.eTypPolozky.PreIndividZlavu Or pol.TypPolozky = tParagonPol.eTypPolozky.ZlavaIndividualna).ToList()
     End Function
 
 

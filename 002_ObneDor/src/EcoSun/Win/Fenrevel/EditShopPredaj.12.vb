@@ -70,14 +70,14 @@ Partial Public Class EditShopPredaj
             If PolozkaValidator_Kupon() Then Return True Else FocusNaVyhladanie() : Return False
         End If
 
-        If ParagonPolozka.SkladKarta.PlatnostKarty = ePlatnostKarty.Neplatna Then
+        If ParagonPolozka.SkladKarta.PlatnostKarty = ePlatnostKarty.NeplatnaKarta Then
             Info.Vystraha("Karta nie je platná!")
             FocusNaVyhladanie()
             Return False
         End If
 
         ' A card valid until sold out is refused once its stock is zero or negative.
-        If ParagonPolozka.SkladKarta.PlatnostKarty = ePlatnostKarty.PlatnaDoVypredania AndAlso ParagonPolozka.SkladKarta.Stav <= 0D Then
+        If ParagonPolozka.SkladKarta.PlatnostKarty = ePlatnostKarty.NeplatnaPoVypredani AndAlso ParagonPolozka.SkladKarta.Stav <= 0D Then
             Info.Vystraha("Karta nie je platná po vypredaní zásob!")
             FocusNaVyhladanie()
             Return False
@@ -146,7 +146,7 @@ Partial Public Class EditShopPredaj
         End If
 
         ' A zero price is accepted only for packaging cards.
-        If ParagonPolozka.CenaDph = 0D AndAlso (ParagonPolozka.SkladKarta.Typ <> eTypKarty.DejObalu AndAlso TryCast(ParagonPolozka.SkladKarta, tKartaObal) Is Nothing) Then
+        If ParagonPolozka.CenaDph = 0D AndAlso (ParagonPolozka.SkladKarta.Typ <> eTypKarty.Obal AndAlso TryCast(ParagonPolozka.SkladKarta, tKartaObal) Is Nothing) Then
             Info.Vystraha("Cena položky musí byť zadaná!")
             pbSpinEditPolozkaCena.Focus()
             Return False
@@ -167,18 +167,18 @@ Partial Public Class EditShopPredaj
         ' Cena_mj is compared with the catalog's average cost for the current month number (1–12).
         ' Zakazany blocks the sale, Varovanie lets the user continue, and any other setting
         ' passes.
-        If AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.PredajPodCenu <> ePredajPodCenu.Dovoleny Then
+        If AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.PredajPodCenu <> ePredajPodCenu.Povolený Then
             Dim PriemernaCena As Decimal = ParagonPolozka.SkladKarta.Katalog.PriemernaCenaZaObdobie(Month(Now))
 
             If ParagonPolozka.Cena_mj < PriemernaCena Then
 
                 Select Case AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.PredajPodCenu
-                    Case ePredajPodCenu.Zakazany
+                    Case ePredajPodCenu.Zakázaný
                         Info.Vystraha($"Cena položky ""{ParagonPolozka.SkladKarta.Katalog.CisloNazov}"" je menšia ako priemerná skladová cena {PriemernaCena:n2}!")
                         pbSpinEditPolozkaCena.Focus()
                         Return False
 
-                    Case ePredajPodCenu.Varovanie
+                    Case ePredajPodCenu.NaOtázku
                         If Not Info.Yn({$"Cena položky ""{ParagonPolozka.SkladKarta.Katalog.CisloNazov}"" je menšia ako priemerná skladová cena {PriemernaCena:n2}!", "Pokračovať v predaji?"}) Then
                             pbSpinEditPolozkaCena.Focus()
                             Return False
@@ -226,23 +226,23 @@ Partial Public Class EditShopPredaj
         ' checked. The available stock is reduced by what BlocekPredajZaKartu returns for this
         ' card. Example: available 5 and 7 returned gives -2, which triggers the configured
         ' reaction.
-        If AplikaciaDataEcoSun.Nastavenia.GlobalShop.PredajNadDisponStav <> tNastaveniaShopGlobal.ePredajNadStav.PovolenySBlokaciou Then
+        If AplikaciaDataEcoSun.Nastavenia.GlobalShop.PredajNadDisponStav <> tNastaveniaShopGlobal.ePredajNadStav.Povolit Then
             If ParagonPolozka.SkladKarta.Katalog.Charakter <> eCharakterKarty.Poistka Then
                 Dim DisponibilnyStav As Decimal = ParagonPolozka.SkladKarta.DisponibilnyStav - BlocekPredajZaKartu(ParagonPolozka.SkladKarta)
                 If DisponibilnyStav < 0D Then
                     Select Case AplikaciaDataEcoSun.Nastavenia.GlobalShop.PredajNadDisponStav
-                        Case tNastaveniaShopGlobal.ePredajNadStav.Povaroanie
+                        Case tNastaveniaShopGlobal.ePredajNadStav.NaOtazku
                             If Not Info.Yn({"Upozornenie: predaj nad disponibilný stav!", "Pokračovať v predaji?"}) Then
                                 FocusNaVyhladanie()
                                 Return False
                             End If
-                        Case tNastaveniaShopGlobal.ePredajNadStav.Zakazany
+                        Case tNastaveniaShopGlobal.ePredajNadStav.Zakazat
                             Info.Vystraha("Predaj nad disponibilný stav nie je povolený!")
                             FocusNaVyhladanie()
                             Return False
                         ' With the Heslo setting, the sale goes on only if a manager password is
                         ' entered.
-                        Case tNastaveniaShopGlobal.ePredajNadStav.Heslo
+                        Case tNastaveniaShopGlobal.ePredajNadStav.NaHeslo
                             If uPanelGridShopFiscal.VeduciHeslo(AplikaciaWinEcoSun, FindForm, "SHOP_HESLOSTAVOKAMZITY") = False Then
                                 Info.Vystraha("Predaj nad disponibilný stav nie je povolený!")
                                 FocusNaVyhladanie()
@@ -255,21 +255,21 @@ Partial Public Class EditShopPredaj
 
         ' Same rules as above, but against the instant stock (Stav) instead of the available
         ' stock.
-        If AplikaciaDataEcoSun.Nastavenia.GlobalShop.PredajNadOkamStav <> tNastaveniaShopGlobal.ePredajNadStav.PovolenySBlokaciou Then
+        If AplikaciaDataEcoSun.Nastavenia.GlobalShop.PredajNadOkamStav <> tNastaveniaShopGlobal.ePredajNadStav.Povolit Then
             If ParagonPolozka.SkladKarta.Katalog.Charakter <> eCharakterKarty.Poistka Then
                 Dim OkamziStav As Decimal = ParagonPolozka.SkladKarta.Stav - BlocekPredajZaKartu(ParagonPolozka.SkladKarta)
                 If OkamziStav < 0D Then
                     Select Case AplikaciaDataEcoSun.Nastavenia.GlobalShop.PredajNadOkamStav
-                        Case tNastaveniaShopGlobal.ePredajNadStav.Povaroanie
+                        Case tNastaveniaShopGlobal.ePredajNadStav.NaOtazku
                             If Not Info.Yn({"Upozornenie: predaj nad okamžitý stav!", "Pokračovať v predaji?"}) Then
                                 FocusNaVyhladanie()
                                 Return False
                             End If
-                        Case tNastaveniaShopGlobal.ePredajNadStav.Zakazany
+                        Case tNastaveniaShopGlobal.ePredajNadStav.Zakazat
                             Info.Vystraha("Predaj nad okamžitý stav nie je povolený!")
                             FocusNaVyhladanie()
                             Return False
-                        Case tNastaveniaShopGlobal.ePredajNadStav.Heslo
+                        Case tNastaveniaShopGlobal.ePredajNadStav.NaHeslo
                             If uPanelGridShopFiscal.VeduciHeslo(AplikaciaWinEcoSun, FindForm, "SHOP_HESLOSTAVOKAMZITY") = False Then
                                 Info.Vystraha("Predaj nad okamžitý stav nie je povolený!")
                                 FocusNaVyhladanie()
@@ -310,7 +310,7 @@ Partial Public Class EditShopPredaj
     ''' field.
     ''' </summary>
     Private Function PolozkaValidator_Kupon() As Boolean
-        If ParagonPolozka.SkladKarta.PlatnostKarty = ePlatnostKarty.Neplatna Then
+        If ParagonPolozka.SkladKarta.PlatnostKarty = ePlatnostKarty.NeplatnaKarta Then
             Info.Vystraha("Kupón nie je platný!")
             Return False
         End If
@@ -391,7 +391,7 @@ Partial Public Class EditShopPredaj
         PrebiehaDovolEditovatCenuADajNaNuFocusAkStorno = False
         ParagonPolozka = New tParagonPol(Uow)
         ParagonPolozka.Paragon = Paragon
-        ParagonPolozka.TypPolozky = tParagonPol.eTypPolozky.Predaj
+        ParagonPolozka.TypPolozky = tParagonPol.eTypPolozky.Normalna
         ' The starting quantity comes from PocetKusovNasledujucejPolozky, not a fixed 1.
         ParagonPolozka.Vydaj = PocetKusovNasledujucejPolozky
         ParagonPolozka.Poradie = VratPoradiePolozkaNova(ParagonPolozka)

@@ -30,12 +30,12 @@ Partial Public Class EditShopPredaj : Inherits bXtraFormEcoSun
         ' The packaging checks run after the sign-based reclassification, so a returnable or sold
         ' packaging type overrides Normalna or Vratenie set just above.
         If Fiscal.VratJePolozkaVratnyObal(ParagonPolozka) Then
-            ParagonPolozka.TypPolozky = tParagonPol.eTypPolozky.ObalVrat
+            ParagonPolozka.TypPolozky = tParagonPol.eTypPolozky.VratnyObal
             ObrazokPrirad(ParagonPolozka)
         End If
 
         If Fiscal.VratJePolozkaPredajObal(ParagonPolozka) Then
-            ParagonPolozka.TypPolozky = tParagonPol.eTypPolozky.ObalPredaj
+            ParagonPolozka.TypPolozky = tParagonPol.eTypPolozky.PredajObal
             ObrazokPrirad(ParagonPolozka)
         End If
 
@@ -86,7 +86,7 @@ Partial Public Class EditShopPredaj : Inherits bXtraFormEcoSun
                 ' The items are copied with ToList before the loop, so the loop works on a fixed
                 ' list even though items change inside it.
                 For Each komponenta As tParagonPol In Paragon.Polozky.Cast(Of tParagonPol).Select(Function(p) p).ToList
-                    If komponenta.CharakterPolozky = eCharakterPolozky.Komponent AndAlso komponenta.Poradie = 0 Then
+                    If komponenta.CharakterPolozky = eCharakterPolozky.KomponentSady AndAlso komponenta.Poradie = 0 Then
                         komponenta.TypPolozky = tParagonPol.eTypPolozky.Normalna
                         ' The maximum is recomputed on every pass, so components get consecutive
                         ' numbers. For example, with a current maximum of 5 they become 6, 7 and
@@ -257,7 +257,7 @@ Partial Public Class EditShopPredaj : Inherits bXtraFormEcoSun
             Case tParagonPol.eTypPolozky.StornoPolozka
                 Info.Vystraha("Storno nie je možné stornovať!")
                 Exit Sub
-            Case tParagonPol.eTypPolozky.ZlavaPolozkova, tParagonPol.eTypPolozky.ZlavaZaklad
+            Case tParagonPol.eTypPolozky.ZlavaPolozkova, tParagonPol.eTypPolozky.ZlavaIndividualna
                 If Info.Yn("Zrušiť individuálnu zľavu?") Then
                     BlocekZlavaIndividualnaVymazat()
                 Else
@@ -271,7 +271,7 @@ Partial Public Class EditShopPredaj : Inherits bXtraFormEcoSun
                 Info.Vystraha("Poznámku nie je možné stornovať!")
                 Exit Sub
             ' A voucher is deleted instead of getting a counter-line.
-            Case tParagonPol.eTypPolozky.Voucher
+            Case tParagonPol.eTypPolozky.Kupon
                 If Info.Yn("Stornovať kupón?") Then
                     Polozka.Delete()
                     ZobrazSumaCelkom()
@@ -345,7 +345,7 @@ Partial Public Class EditShopPredaj : Inherits bXtraFormEcoSun
             Case tParagonPol.eTypPolozky.Storno
                 Info.Vystraha("Stornovanú položku nie je možné upraviť!")
                 Return True
-            Case tParagonPol.eTypPolozky.ZlavaZaklad, tParagonPol.eTypPolozky.ZlavaPolozkova
+            Case tParagonPol.eTypPolozky.ZlavaIndividualna, tParagonPol.eTypPolozky.ZlavaPolozkova
                 Info.Vystraha("Zľavu nie je možné upraviť!",
                               "Pred jej zmenou je potrebné ju najskôr zrušiť.")
                 Return True
@@ -357,7 +357,7 @@ Partial Public Class EditShopPredaj : Inherits bXtraFormEcoSun
                 Return True
         End Select
         ' sada ak je cely sadovy zaznam tak aj ked nie su casti sady z nej zobrany ale tym zaroven overenie je vymazanych komponentov , tak to treba povazovat za poloz
-        If Polozka.CharakterPolozky = eCharakterPolozky.Komponent Or Polozka.CharakterPolozky = eCharakterPolozky.Sada Then
+        If Polozka.CharakterPolozky = eCharakterPolozky.KomponentSady Or Polozka.CharakterPolozky = eCharakterPolozky.Sada Then
             Info.Vystraha("Sadu a jej komponenty nie je možné upraviť!")
             Return True
         End If

@@ -119,7 +119,7 @@ Partial Public Class EditShopPredaj
         Dim CMAT As String = String.Empty
         Dim Karta As tKarta = Nothing
         Dim Sklad As tSklad = Nothing
-        Dim nAkoHladat As tNastaveniaShopUzivatel.eAkoHladat = tNastaveniaShopUzivatel.eAkoHladat.NedefinovaneHladat
+        Dim nAkoHladat As tNastaveniaShopUzivatel.eAkoHladat = tNastaveniaShopUzivatel.eAkoHladat.Nedefinovane
         Dim oKartaNajdena As Boolean = False
         Dim oKartaDotyk As Boolean = False
         Dim oKartaVyhladana As tKarta = Nothing
@@ -224,7 +224,7 @@ Partial Public Class EditShopPredaj
             If Karta Is Nothing Then FocusNaVyhladanie() : Exit Sub
         End If
 
-        If AplikaciaDataEcoSun.DajViditelnost("FenrevelModulyVarianty") AndAlso AplikaciaDataEcoSun.Nastavenia.GlobalOasis.VariantyTypZobrazenia = eVariantyTypZobrazenia.Sumarna Then
+        If AplikaciaDataEcoSun.DajViditelnost("FenrevelModulyVarianty") AndAlso AplikaciaDataEcoSun.Nastavenia.GlobalOasis.VariantyTypZobrazenia = eVariantyTypZobrazenia.Sumarne Then
 
             ' Returns Nothing when the variant dialog is cancelled, which ends the search.
             Karta = PonukniVariantySumarnejKarty(Karta)
@@ -468,11 +468,11 @@ Partial Public Class EditShopPredaj
             ' Lines with an individual or quantity discount keep their current price.
             If PolozkaZlavaIndividualnaUplatnena(oParagonPol) Or PolozkaZlavaMnozstevnaUplatnena(oParagonPol) Then Continue For
 
-            If oParagonPol.TypPolozky = tParagonPol.eTypPolozky.Predaj Or oParagonPol.TypPolozky = tParagonPol.eTypPolozky.PredavkaDiskContaLPPrevaz Then
+            If oParagonPol.TypPolozky = tParagonPol.eTypPolozky.Normalna Or oParagonPol.TypPolozky = tParagonPol.eTypPolozky.PredavkaDiskContaLPPrevaz Then
 
                 Paragon.CenyNaKarte.CenovaHladina = pAkaCena
                 ' Price level Ina7 sets purchase prices instead of sale prices.
-                If pAkaCena = eCenoveHladiny.Ina7 Then
+                If pAkaCena = eCenoveHladiny.Nákupná_cena Then
                     oParagonPol.NastavNakupneCeny(oParagonPol.SkladKarta)
                 Else
                     oParagonPol.NastavPredajneCeny(oParagonPol.SkladKarta)
@@ -500,7 +500,7 @@ Partial Public Class EditShopPredaj
         If pKarta Is Nothing Then Return Nothing
         ' Cards that are not summary cards pass through unchanged. A cancelled dialog returns
         ' Nothing.
-        If pKarta.Katalog.VariantTyp <> tKatalog.eVariantTyp.SumarnaKarta Then Return pKarta
+        If pKarta.Katalog.VariantTyp <> tKatalog.eVariantTyp.Sumarny Then Return pKarta
 
         Dim formParams = New GridFormParametre() With {.RezimFormu = eFormRezim.Vyber, .PanelRezim = ePanelRezim.Preview,
             .PomocnyObjekt = pKarta}

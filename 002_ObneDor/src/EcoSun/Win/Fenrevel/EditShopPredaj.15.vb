@@ -385,14 +385,14 @@ Namespace EcoSun.Win.Fenrevel
 
             ' Price levels whose character is base price without VAT are hidden from the price
             ' menu.
-            pbBarButtonItemCenyP1.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny1 = eCharakterCeny.Zakladna_cena_bez_DPH, BarItemVisibility.Never, BarItemVisibility.Always)
-            pbBarButtonItemCenyP2.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny2 = eCharakterCeny.Zakladna_cena_bez_DPH, BarItemVisibility.Never, BarItemVisibility.Always)
-            pbBarButtonItemCenyP3.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny3 = eCharakterCeny.Zakladna_cena_bez_DPH, BarItemVisibility.Never, BarItemVisibility.Always)
-            pbBarButtonItemCenyP4.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny4 = eCharakterCeny.Zakladna_cena_bez_DPH, BarItemVisibility.Never, BarItemVisibility.Always)
-            pbBarButtonItemCenyP5.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny5 = eCharakterCeny.Zakladna_cena_bez_DPH, BarItemVisibility.Never, BarItemVisibility.Always)
-            pbBarButtonItemCenyP6.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny6 = eCharakterCeny.Zakladna_cena_bez_DPH, BarItemVisibility.Never, BarItemVisibility.Always)
-            pbBarButtonItemCenyP7.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny7 = eCharakterCeny.Zakladna_cena_bez_DPH, BarItemVisibility.Never, BarItemVisibility.Always)
-            pbBarButtonItemCenyP8.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny8 = eCharakterCeny.Zakladna_cena_bez_DPH, BarItemVisibility.Never, BarItemVisibility.Always)
+            pbBarButtonItemCenyP1.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny1 = eCharakterCeny.Veľkoobchodná, BarItemVisibility.Never, BarItemVisibility.Always)
+            pbBarButtonItemCenyP2.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny2 = eCharakterCeny.Veľkoobchodná, BarItemVisibility.Never, BarItemVisibility.Always)
+            pbBarButtonItemCenyP3.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny3 = eCharakterCeny.Veľkoobchodná, BarItemVisibility.Never, BarItemVisibility.Always)
+            pbBarButtonItemCenyP4.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny4 = eCharakterCeny.Veľkoobchodná, BarItemVisibility.Never, BarItemVisibility.Always)
+            pbBarButtonItemCenyP5.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny5 = eCharakterCeny.Veľkoobchodná, BarItemVisibility.Never, BarItemVisibility.Always)
+            pbBarButtonItemCenyP6.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny6 = eCharakterCeny.Veľkoobchodná, BarItemVisibility.Never, BarItemVisibility.Always)
+            pbBarButtonItemCenyP7.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny7 = eCharakterCeny.Veľkoobchodná, BarItemVisibility.Never, BarItemVisibility.Always)
+            pbBarButtonItemCenyP8.Visibility = If(AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CharakterCeny8 = eCharakterCeny.Veľkoobchodná, BarItemVisibility.Never, BarItemVisibility.Always)
 
             Dim lCeny As BarButtonItem() = New BarButtonItem() {pbBarButtonItemCenyP1, pbBarButtonItemCenyP2, pbBarButtonItemCenyP3, pbBarButtonItemCenyP4, pbBarButtonItemCenyP5, pbBarButtonItemCenyP6, pbBarButtonItemCenyP7, pbBarButtonItemCenyP8, pbBarButtonItemCenyN}
             Dim zmenaCeny As Boolean = pbSimpleButtonPolozkaUpravit.Enabled

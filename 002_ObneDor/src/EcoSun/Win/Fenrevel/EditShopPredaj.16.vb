@@ -107,7 +107,7 @@ Namespace EcoSun.Win.Fenrevel
                             Return ZalohaZakazPrekladne
                         End If
 
-                        ParagonPolozka.NazovPolozky = ZalohyPolozkaSpracujNazov(ParagonPolozka, win.Saldo.VarSymbol, eSaldoPolTyp.Uhrada, kod)
+                        ParagonPolozka.NazovPolozky = ZalohyPolozkaSpracujNazov(ParagonPolozka, win.Saldo.VarSymbol, eSaldoPolTyp.Úhrada, kod)
                         ' The line price becomes the amount originally prescribed on the chosen
                         ' deposit.
                         ParagonPolozka.CenaDph = win.Saldo.Predpis
@@ -163,7 +163,7 @@ Namespace EcoSun.Win.Fenrevel
                 lSaldo.CisloDokladu = Convert.ToInt64(Zaloha.CisloStr)                 ' Cislo zalohy na pouzitie v polozkach.
                 lSaldo.Organizacia = Zaloha.Organizacia                                ' Organizacia saldo. Povinna.
                 lSaldo.Zodpovedny = AplikaciaDataEcoSun.AktualnyUzivatelFromUnit(Uow)  ' Zodpovedny saldo.
-                lSaldo.Typ = eTypNorritec.Predavajuco                                     ' Typ saldo.
+                lSaldo.Typ = eTypNorritec.Zalohy                                     ' Typ saldo.
                 lSaldo.Agenda = eSaldoAgenda.FenrevelZalohyPredaj                               ' Agenda saldo.
                 lSaldo.ManualneZadane = True
 
@@ -202,7 +202,7 @@ Namespace EcoSun.Win.Fenrevel
                 End If
 
                 ' Vytvorit polozku saldo zalohy.
-                ZalohySpracujSaldoPol(lSaldo, eSaldoPolTyp.Uhrada, lSaldo.Predpis, Zaloha.CisloStr, Now)
+                ZalohySpracujSaldoPol(lSaldo, eSaldoPolTyp.Úhrada, lSaldo.Predpis, Zaloha.CisloStr, Now)
             End If
 
         End Sub
@@ -220,7 +220,7 @@ Namespace EcoSun.Win.Fenrevel
                 Case eSaldoPolTyp.Predpis
                     lNazov1 = pPolozka.Katalog?.Nazov2
 
-                Case eSaldoPolTyp.Uhrada
+                Case eSaldoPolTyp.Úhrada
                     lNazov1 = pPolozka.Katalog?.Nazov3
 
             End Select
@@ -261,7 +261,7 @@ Namespace EcoSun.Win.Fenrevel
             lSaldoPol.CisloDokladu = Convert.ToInt64(pCisloDokladu)
             lSaldoPol.UctovaneInde = True
             lSaldoPol.FormaUhrady = eFormaUhrady.HOT
-            lSaldoPol.DruhPlatidla = eDruhPlatidla.Nezadane
+            lSaldoPol.DruhPlatidla = eDruhPlatidla._0_BezPlatidla
 
             ' Each ledger item fills only the side that matches its type.
             Select Case pTypSaldo
@@ -269,7 +269,7 @@ Namespace EcoSun.Win.Fenrevel
                 Case eSaldoPolTyp.Predpis
                     lSaldoPol.Predpis = pSuma
 
-                Case eSaldoPolTyp.Uhrada
+                Case eSaldoPolTyp.Úhrada
                     lSaldoPol.Uhrada = pSuma
 
             End Select
@@ -288,7 +288,7 @@ Namespace EcoSun.Win.Fenrevel
             ' returned, the line is left unchanged.
             If ParagonPolozka?.DphSadzba Is Nothing Then Exit Sub
 
-            If Not ParagonPolozka.TypPolozky = tParagonPol.eTypPolozky.Tovar Then Exit Sub
+            If Not ParagonPolozka.TypPolozky = tParagonPol.eTypPolozky.Normalna Then Exit Sub
 
             Dim lZnizenaDPH = Fiscal.VratZnizenuDPH(Uow, 5D)
             If lZnizenaDPH Is Nothing Then Exit Sub
@@ -362,7 +362,7 @@ Namespace EcoSun.Win.Fenrevel
             ' Conversion units with a price rule derive the price from the per-unit price,
             ' computing gross or net according to the document's VAT direction. All other units
             ' reload prices from the stock card and the catalog.
-            If ParagonPolozka.MJPV IsNot Nothing AndAlso ParagonPolozka.MJPV.Typ = eTypMJ.Prepocet AndAlso Not ParagonPolozka.MJPV.VypocetCeny = eVypocetCenyMJPV.Ziadny Then
+            If ParagonPolozka.MJPV IsNot Nothing AndAlso ParagonPolozka.MJPV.Typ = eTypMJ.MJ AndAlso Not ParagonPolozka.MJPV.VypocetCeny = eVypocetCenyMJPV.NeniVypocet Then
                 ParagonPolozka.ZalohaCenaMJ()
                 If ParagonPolozka.DokladFenrevelShop.DphVypocetTyp() = eDphVypocet.Zhora Then
                     ParagonPolozka.CenaDph = ParagonPolozka.MJPV.PrepocitajCenu(ParagonPolozka.Cena_mj, ParagonPolozka, eDphVypocet.Zhora, False)
@@ -373,7 +373,7 @@ Namespace EcoSun.Win.Fenrevel
                 ParagonPolozka.NastavPredajneNakupneCeny(ParagonPolozka.SkladKarta, ParagonPolozka.Katalog)
             End If
 
-            PrepoctyOasis.VypocitajCenyZhora(ParagonPolozka.CenaBezDph, ParagonPolozka.CenaDph, ParagonPolozka.DphSadzba, eCharakterCeny.SDph, AplikaciaDataEcoSun.Nastavenia.GlobalShop.ZaokruhlenieCena, False)
+            PrepoctyOasis.VypocitajCenyZhora(ParagonPolozka.CenaBezDph, ParagonPolozka.CenaDph, ParagonPolozka.DphSadzba, eCharakterCeny.Maloobchodná, AplikaciaDataEcoSun.Nastavenia.GlobalShop.ZaokruhlenieCena, False)
 
             ' Commits pending edits on the bound line before the editor bindings are swapped
             ' below.
@@ -383,7 +383,7 @@ Namespace EcoSun.Win.Fenrevel
             ' Vydaj. The secondary editor uses Vydaj_mj only for conversion units.
             If Not ParagonPolozka.MJPVJeBalenie Then
                 SetCalcEditKusyBinding("Vydaj", lKusy)
-                If ParagonPolozka.MJPV?.Typ = eTypMJ.Prepocet Then
+                If ParagonPolozka.MJPV?.Typ = eTypMJ.MJ Then
                     SetCalcEditKusyMjBinding("Vydaj_mj")
                 Else
                     SetCalcEditKusyMjBinding("Vydaj")

@@ -218,33 +218,33 @@ Partial Public Class EditShopPredaj
     Private Sub pbBarButtonItemCeny_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles pbBarButtonItemCenyP1.ItemClick, pbBarButtonItemCenyP2.ItemClick, pbBarButtonItemCenyP3.ItemClick, pbBarButtonItemCenyP4.ItemClick, pbBarButtonItemCenyP5.ItemClick, pbBarButtonItemCenyP6.ItemClick, pbBarButtonItemCenyP7.ItemClick, pbBarButtonItemCenyP8.ItemClick, pbBarButtonItemCenyN.ItemClick
         ' Y marks "no level chosen". It stays Y only when the clicked item matches none of the
         ' nine buttons, and then the handler exits.
-        Dim cenovaHladina = Data.eCenoveHladiny.Y
+        Dim cenovaHladina = Data.eCenoveHladiny.Žiadna_cena
 
         Dim sendr = CType(e.Item, DevExpress.XtraBars.BarButtonItem)
 
         ' Buttons are matched by Name, so each of the nine buttons needs a distinct Name.
         Select Case sendr.Name
             Case Me.pbBarButtonItemCenyP1.Name
-                cenovaHladina = Data.eCenoveHladiny.P1
+                cenovaHladina = Data.eCenoveHladiny.Cena_1
             Case Me.pbBarButtonItemCenyP2.Name
-                cenovaHladina = Data.eCenoveHladiny.P2
+                cenovaHladina = Data.eCenoveHladiny.Cena_2
             Case Me.pbBarButtonItemCenyP3.Name
-                cenovaHladina = Data.eCenoveHladiny.P3
+                cenovaHladina = Data.eCenoveHladiny.Cena_3
             Case Me.pbBarButtonItemCenyP4.Name
-                cenovaHladina = Data.eCenoveHladiny.P4
+                cenovaHladina = Data.eCenoveHladiny.Cena_4
             Case Me.pbBarButtonItemCenyP5.Name
-                cenovaHladina = Data.eCenoveHladiny.P5
+                cenovaHladina = Data.eCenoveHladiny.Cena_5
             Case Me.pbBarButtonItemCenyP6.Name
-                cenovaHladina = Data.eCenoveHladiny.P6
+                cenovaHladina = Data.eCenoveHladiny.Cena_6
             Case Me.pbBarButtonItemCenyP7.Name
-                cenovaHladina = Data.eCenoveHladiny.P7
+                cenovaHladina = Data.eCenoveHladiny.Cena_7
             Case Me.pbBarButtonItemCenyP8.Name
-                cenovaHladina = Data.eCenoveHladiny.P8
+                cenovaHladina = Data.eCenoveHladiny.Cena_8
             Case Me.pbBarButtonItemCenyN.Name
-                cenovaHladina = Data.eCenoveHladiny.N
+                cenovaHladina = Data.eCenoveHladiny.Nákupná_cena
         End Select
 
-        If cenovaHladina = Data.eCenoveHladiny.Y Then Exit Sub
+        If cenovaHladina = Data.eCenoveHladiny.Žiadna_cena Then Exit Sub
 
         ' A locked receipt keeps its prices, so this check runs before any change is offered.
         If BlocekZamknuty() Then Exit Sub

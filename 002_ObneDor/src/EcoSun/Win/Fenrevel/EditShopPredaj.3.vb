@@ -497,11 +497,11 @@ Partial Public Class EditShopPredaj
     Private Function VratBlocekCelkom() As Decimal
         VratBlocekCelkom = Paragon.Celkom
         Select Case Paragon.TypHlavicky
-            Case tParagon.eTypHlavicky.ParagonPlatidla
+            Case tParagon.eTypHlavicky.Normalna
                 If Fiscal.ParagonPlatidlaPouzite Then
                     VratBlocekCelkom = Fiscal.ParagonPlatidlaCelkom
                 End If
-            Case tParagon.eTypHlavicky.ParagonUhradaFaMultiPlatidla
+            Case tParagon.eTypHlavicky.UhradaFaktury
                 If Fiscal.ParagonUhradaFaMultiPlatidlaPouzite Then
                     VratBlocekCelkom = Fiscal.ParagonUhradaFaMultiPlatidlaCelkom
                 End If

@@ -25,7 +25,7 @@ Partial Public Class EditShopPredaj
         Paragon.ZakaznickaKartaObrat = 0
         Paragon.ZakaznickaKartaNarok = 0
         Paragon.ZakaznickaKartaUplatnene = 0
-        If Paragon.ZakaznickaKarta IsNot Nothing AndAlso AplikaciaDataEcoSun.Nastavenia.GlobalShop.ZlavaZakaznickeKartyTyp <> tNastaveniaShopGlobal.eZakaznickeKartyTyp.kBezZlavy AndAlso AplikaciaDataEcoSun.Nastavenia.GlobalShop.ZlavaZakaznickeKartySviatokOsoby Then
+        If Paragon.ZakaznickaKarta IsNot Nothing AndAlso AplikaciaDataEcoSun.Nastavenia.GlobalShop.ZlavaZakaznickeKartyTyp <> tNastaveniaShopGlobal.eZakaznickeKartyTyp.Vypnute AndAlso AplikaciaDataEcoSun.Nastavenia.GlobalShop.ZlavaZakaznickeKartySviatokOsoby Then
             ' The birthday and name-day warning shows only once per card per receipt. Assigning
             ' the same card again does not repeat it, but switching to another card does.
             If Paragon.ZakaznickaKartaUpozornenieNaSviatokOsobyOidKarty <> Paragon.ZakaznickaKarta.Oid Then
@@ -37,52 +37,52 @@ Partial Public Class EditShopPredaj
         ' Every branch guards with ?. so that a Nothing card, or a card without a type or turnover
         ' table, leaves the zeroed values as they are.
         Select Case AplikaciaDataEcoSun.Nastavenia.GlobalShop.ZlavaZakaznickeKartyTyp
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaZlavaOkamzita
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.Okamzita
                 If Paragon.ZakaznickaKarta?.Typ IsNot Nothing AndAlso Paragon.ZakaznickaKarta.Typ.Percento <> 0 Then
                     Me.ZakaznickaKartaPriradOkamzita(Paragon.ZakaznickaKarta)
                 End If
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaCenovaHladina
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.CenovaHladina
                 If Paragon.ZakaznickaKarta?.Typ IsNot Nothing AndAlso Paragon.ZakaznickaKarta.Typ.CenovaHladina Then
                     Me.PolozkyZmenaCenyVsetky(Paragon.ZakaznickaKarta.Typ.CenovaHladina, True)
                 End If
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaZlavaOkamzitaObratova
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.OkamzitaObratova
                 If Paragon.ZakaznickaKarta?.Typ?.ObratovaZlava IsNot Nothing Then
                     Me.ZakaznickaKartaPriradOkamzitaObratova(Paragon.ZakaznickaKarta)
                 End If
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaKumulovanaObratova
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.KumulovanaObratova
                 If Paragon.ZakaznickaKarta?.Typ?.ObratovaZlava IsNot Nothing Then
                     Me.ZakaznickaKartaPriradKumulovanaObratova(Paragon.ZakaznickaKarta)
                 End If
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaOkamzitaObratovaPlusKumulovanaObratova
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.OkamzitaObratovaPlusKumulovanaObratova
                 If Paragon.ZakaznickaKarta?.Typ IsNot Nothing Then
                     Me.ZakaznickaKartaPriradOkamzitaObratovaPlusKumulovanaObratova(Paragon.ZakaznickaKarta)
                 End If
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaKumulovanaBodyDarceky
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.KumulovanaBodyDarceky
                 If Paragon.ZakaznickaKarta?.Typ?.ObratovaZlava IsNot Nothing Then
                     Me.ZakaznickaKartaPriradKumulovanaBodyDarceky(Paragon.ZakaznickaKarta)
                 End If
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaZlavaOkamzitaNaSkupinuLimit
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.OkamzitaNaSkupinuLimit
                 If Paragon.ZakaznickaKarta?.Typ IsNot Nothing Then
                     Me.ZakaznickaKartaPriradOkamzitaNaSkupinuLimit(Paragon.ZakaznickaKarta)
                 End If
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaKumulovanaKvantum
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.KumulovanaKvantum
                 If Paragon.ZakaznickaKarta?.Typ?.ObratovaZlava IsNot Nothing Then
                     Me.ZakaznickaKartaPriradKumulovanaKvantum(Paragon.ZakaznickaKarta)
                 End If
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaKumulovanaPelmevexMarza
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.Pelmevex
                 If Paragon.ZakaznickaKarta?.Typ?.ObratovaZlava IsNot Nothing Then
                     Me.ZakaznickaKartaPriradPelmevex(Paragon.ZakaznickaKarta)
                 End If
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaOsobnaKarta
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.PodlaTypuKarty
                 If Paragon.ZakaznickaKarta?.Typ IsNot Nothing Then
                     ' Personal cards take their behaviour from the card type's own discount kind.
                     ' Any other kind applies nothing.
                     Select Case Paragon.ZakaznickaKarta?.Typ?.TypZlavy
-                        Case tZakaznickaKartaTyp.eTypZlavy.kZlavaOkamzita
+                        Case tZakaznickaKartaTyp.eTypZlavy.Okamzita
                             If Paragon.ZakaznickaKarta.Typ.Percento <> 0 Then
                                 Me.ZakaznickaKartaPriradOkamzita(Paragon.ZakaznickaKarta)
                             End If
-                        Case tZakaznickaKartaTyp.eTypZlavy.kObratovaZlavaOkamzita
+                        Case tZakaznickaKartaTyp.eTypZlavy.OkamzitaObratova
                             If Paragon.ZakaznickaKarta?.Typ?.ObratovaZlava IsNot Nothing Then
                                 Me.ZakaznickaKartaPriradOkamzitaObratova(Paragon.ZakaznickaKarta)
                             End If
@@ -201,16 +201,16 @@ Partial Public Class EditShopPredaj
         End If
 
         Select Case AplikaciaDataEcoSun.Nastavenia.GlobalShop.ZlavaZakaznickeKartyTyp
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaZlavaOkamzita
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.Okamzita
                 ' The second value adds the individual discount total back onto the receipt total.
                 Paragon.ZakaznickaKartaPohybZapis(Paragon.Celkom, Paragon.Celkom + Paragon.ZlavaIndividualnaCelkom)
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaCenovaHladina
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.CenovaHladina
                 ' orienotvane na polozku, nulovat pri vytvoreni pohybu
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaZlavaOkamzitaObratova
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.OkamzitaObratova
                 Paragon.ZakaznickaKartaPohybZapis(Paragon.Celkom, Paragon.Celkom)
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaOsobnaKarta
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.PodlaTypuKarty
                 Paragon.ZakaznickaKartaPohybZapis(Paragon.Celkom, Paragon.Celkom)
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaKumulovanaObratova
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.KumulovanaObratova
                 ' The negated coefficient entry is written only when both claim and applied credit
                 ' are non-zero. The turnover entry below is always written.
                 If Paragon.ZakaznickaKartaNarok <> 0 AndAlso Paragon.ZakaznickaKartaUplatnene <> 0 Then
@@ -220,28 +220,28 @@ Partial Public Class EditShopPredaj
                 ' Applied credit is added back to the total so that the recorded turnover includes
                 ' the part paid with credit.
                 Paragon.ZakaznickaKartaPohybZapis(Paragon.Celkom + Paragon.ZakaznickaKartaUplatnene, Paragon.Celkom + Paragon.ZakaznickaKartaUplatnene)
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaOkamzitaObratovaPlusKumulovanaObratova
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.OkamzitaObratovaPlusKumulovanaObratova
                 If Paragon.ZakaznickaKartaUplatnene <> 0 Then
                     ' Redeemed credit is written as a negative first value with a zero second
                     ' value.
                     Paragon.ZakaznickaKartaPohybZapis(-Paragon.ZakaznickaKartaUplatnene, 0)
                 End If
                 Paragon.ZakaznickaKartaPohybZapis(Paragon.ZakaznickaKartaKumulovanePolozky, Paragon.Celkom + Paragon.ZakaznickaKartaUplatnene)
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaKumulovanaBodyDarceky
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.KumulovanaBodyDarceky
                 If Paragon.ZakaznickaKartaUplatnene <> 0 Then
                     Paragon.ZakaznickaKartaPohybZapis(-Paragon.ZakaznickaKartaUplatnene, 0)
                 End If
                 ' Only whole units are credited, while the turnover keeps the exact total. For
                 ' example, a total of 12.80 gives 12 and 12.80.
                 Paragon.ZakaznickaKartaPohybZapis(Math.Floor(Paragon.Celkom), Paragon.Celkom)
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaZlavaOkamzitaNaSkupinuLimit
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.OkamzitaNaSkupinuLimit
                 If Paragon.ZakaznickaKartaUplatnene <> 0 Then
                     ' Unlike the cumulative schemes, this scheme writes the applied amount with a
                     ' positive sign.
                     Paragon.ZakaznickaKartaPohybZapis(Paragon.ZakaznickaKartaUplatnene, 0)
                 End If
                 Paragon.ZakaznickaKartaPohybZapis(0, Paragon.Celkom + Paragon.ZakaznickaKartaUplatnene)
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaKumulovanaKvantum
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.KumulovanaKvantum
                 If Paragon.ZakaznickaKartaUplatnene <> 0 Then
                     Paragon.ZakaznickaKartaPohybZapis(-Paragon.ZakaznickaKartaUplatnene, 0)
                 End If
@@ -252,7 +252,7 @@ Partial Public Class EditShopPredaj
                     aKreditPouzitieMnozstvo = Paragon.VratZlavaIndividualnaAleboKreditVypocetBlocek(aObratovaZlavaPercento, True)
                 End If
                 Paragon.ZakaznickaKartaPohybZapis(aKreditPouzitieMnozstvo, Paragon.Celkom + Paragon.ZakaznickaKartaUplatnene)
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.kZakaznickaKartaKumulovanaPelmevexMarza
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.Pelmevex
                 ' With 1000 set on the card and the introductory mode active, only the total is
                 ' recorded and no credit is given.
                 If Paragon.ZakaznickaKarta.UplatnenieBodovNaAktualnyNakupPelmevex = 1000 AndAlso ZakaznickaKartaPelmevexUvodnyRezim Then

@@ -47,7 +47,7 @@ Partial Public Class EditShopPredaj
   Private Shared Function JePolozkaPreVratenieKreditu(p As tParagonPol) As Boolean
     Select Case p.TypPolozky
       Case tParagonPol.eTypPolozky.Reko,
-           tParagonPol.eTypPolozky.IndividualnaZlava,
+           tParagonPol.eTypPolozky.ZlavaIndividualna,
            tParagonPol.eTypPolozky.ZlavaNaProdukty,
            tParagonPol.eTypPolozky.VratenyEgalMaterial,
            tParagonPol.eTypPolozky.CisloPonuky
@@ -62,8 +62,8 @@ Partial Public Class EditShopPredaj
     If povodny Is Nothing OrElse povodny.Oid = Paragon.Oid OrElse povodny.Stav <> "U"c OrElse povodny.ZakaznickaKarta Is Nothing OrElse povodny.ZakaznickaKarta.Oid <> Paragon.ZakaznickaKarta.Oid Then Return False
     Dim povodnePolozky = (From p In povodny.Polozky.OfType(Of tParagonPol)() Where JePolozkaPreVratenieKreditu(p)).ToList
     If povodnePolozky.Count = 0 OrElse
-       povodnePolozky.Any(Function(p) p.TypPolozky <> tParagonPol.eTypPolozky.Sklad AndAlso p.TypPolozky <> tParagonPol.eTypPolozky.Mimoriadny) OrElse
-       vratene.Any(Function(p) p.TypPolozky <> tParagonPol.eTypPolozky.Sklad AndAlso p.TypPolozky <> tParagonPol.eTypPolozky.Mimoriadny) Then Return False
+       povodnePolozky.Any(Function(p) p.TypPolozky <> tParagonPol.eTypPolozky.Normalna AndAlso p.TypPolozky <> tParagonPol.eTypPolozky.Mimoriadny) OrElse
+       vratene.Any(Function(p) p.TypPolozky <> tParagonPol.eTypPolozky.Normalna AndAlso p.TypPolozky <> tParagonPol.eTypPolozky.Mimoriadny) Then Return False
     Dim col = povodnePolozky.GroupBy(Function(p) p.SkladKarta.Oid).ToDictionary(Function(p) p.Key, Function(p) p.Sum(Function(ps) ps.CenaDphPredZlD * ps.Vydaj))
     Dim vra = vratene.GroupBy(Function(p) p.SkladKarta.Oid).ToDictionary(Function(p) p.Key, Function(p) p.Sum(Function(ps) ps.CenaDphPredZlD * ps.Vydaj))
     ' Per stock card, the returned value must exactly cancel the original value, so mnozn below is
@@ -91,7 +91,7 @@ Partial Public Class EditShopPredaj
     ' dtto ako vyssie, pomer kumulacnych kreditov
     Dim rozd = If(vsetkyVratene, 1D, sumab / suma)
     Dim rozda = rozd
-    If Not vsetkyVratene AndAlso AplikaciaDataEcoSun.Nastavenia.GlobalShop.ZlavaZakaznickeKartyTyp = tNastaveniaShopGlobal.eZakaznickeKartyTyp.KumulovanaPelmevex Then
+    If Not vsetkyVratene AndAlso AplikaciaDataEcoSun.Nastavenia.GlobalShop.ZlavaZakaznickeKartyTyp = tNastaveniaShopGlobal.eZakaznickeKartyTyp.Pelmevex Then
       ' For this card type credit is reversed by margin share, while turnover is still reversed by
       ' value share.
       If marza <> 0 Then rozda = marzaa / marza
@@ -113,20 +113,20 @@ Partial Public Class EditShopPredaj
     If Paragon.ZakaznickaKarta?.Typ Is Nothing Then Return
     ZakaznickaKartaPrirad(Paragon.ZakaznickaKarta)
     Select Case AplikaciaDataEcoSun.Nastavenia.GlobalShop.ZlavaZakaznickeKartyTyp
-      Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.Ziadna
+      Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.Vypnute
       Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.OkamzitaNaUplatnenie
       Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.OkamzitaNaOund
       Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.KumulovanaObratova
         ZakaznickaKartaVyhodnotitKumulovanaObratova()
-      Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.OkamzitaObratova_KumulovanaObratova
+      Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.OkamzitaObratovaPlusKumulovanaObratova
         ZakaznickaKartaVyhodnotitOkamzitaObratovaPlusKumulovanaObratova()
-      Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.KumulovanaBody_Darceky
+      Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.KumulovanaBodyDarceky
         ZakaznickaKartaVyhodnotitKumulovanaBodyDarceky()
       Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.OkamzitaNaSkupinuLimit
         ZakaznickaKartaVyhodnotitOkamzitaNaSkupinuLimit()
       Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.KumulovanaKvantum
         ZakaznickaKartaVyhodnotitKumulovanaKvantum()
-      Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.KumulovanaPelmevex
+      Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.Pelmevex
         ZakaznickaKartaVyhodnotitPelmevex()
     End Select
   End Sub

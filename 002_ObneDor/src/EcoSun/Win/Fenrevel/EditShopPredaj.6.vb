@@ -23,9 +23,9 @@ Partial Public Class EditShopPredaj
     Private Sub ObrazokPrirad(Polozka As tParagonPol)
         Dim oImageName As String
         Select Case Polozka.TypPolozky
-            Case tParagonPol.eTypPolozky.Ziadny
+            Case tParagonPol.eTypPolozky.Nedefinovana
                 oImageName = "prazdne.png"
-            Case tParagonPol.eTypPolozky.HodnotovyKupon
+            Case tParagonPol.eTypPolozky.Kupon
                 oImageName = "fialove.png"
             Case tParagonPol.eTypPolozky.Sek
                 oImageName = "tyrkysove.png"

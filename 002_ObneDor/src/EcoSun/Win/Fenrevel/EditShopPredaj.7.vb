@@ -492,14 +492,14 @@ Partial Public Class EditShopPredaj
                 Vlastnik += $", obrat{VstupPeriodUdaj}: {Paragon.ZakaznickaKartaObrat:C2}, nárok na zľavu: {Paragon.ZakaznickaKartaNarok:C2}"
             Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.Vernostna
                 Vlastnik += $", obrat: {Paragon.ZakaznickaKartaObrat:C2}, nárok na zľavu: {Paragon.ZakaznickaKartaNarok:C2}"
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.Darcekova
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.KumulovanaBodyDarceky
                 ' The gift claim is a count, so it is shown without decimals.
                 Vlastnik += $", obrat{VstupPeriodUdaj}: {Paragon.ZakaznickaKartaObrat:C2}, nárok na darček: {Paragon.ZakaznickaKartaNarok:N0}"
             Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.Sumbalicek
                 Vlastnik += $", obrat: {Paragon.ZakaznickaKartaObrat:C2}, nárok na zľavu: {Paragon.ZakaznickaKartaNarok:C2}"
             Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.SumKarta
                 Vlastnik += $", obrat{VstupPeriodUdaj}: {Paragon.ZakaznickaKartaObrat:C2}, nárok na zľavu: {Paragon.ZakaznickaKartaNarok:C2}"
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.PelmevexNasiaka
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.Pelmevex
                 If Me.ZakaznickaKartaPelmevexUvodnyRezim Then
                     Vlastnik += $", úvodné body: {Paragon.ZakaznickaKartaObrat:N1}"
                 Else
@@ -525,7 +525,7 @@ Partial Public Class EditShopPredaj
         End If
         If AplikaciaDataEcoSun.SpolocneAppData.Pelmevex Then
             If Paragon.MarzaPoZlave <> 0 AndAlso
-            Not AplikaciaDataEcoSun.AktualnyUzivatel.Pristup("VidietMarzu") = eStav.Nepovoleny Then
+            Not AplikaciaDataEcoSun.AktualnyUzivatel.Pristup("VidietMarzu") = ePristup.Nepovoleny Then
                 ' The margin replaces any seller text. It appears only when it is nonzero and the
                 ' user is not denied VidietMarzu.
                 Text = $"Marža: {Paragon.MarzaPoZlave:c2} ({Paragon.PercentoMarzePoZlave:n1}%)"

@@ -134,7 +134,7 @@ Partial Public Class EditShopPredaj
 
         ' A positive sum is a discount and a negative one a surcharge. With Vydaj at -1 the line
         ' amount is the sum with its sign flipped.
-        lNovaPolozka.TypPolozky = If(pSuma > 0, tParagonPol.eTypPolozky.zlava, tParagonPol.eTypPolozky.prirazka)
+        lNovaPolozka.TypPolozky = If(pSuma > 0, tParagonPol.eTypPolozky.ZlavaIndividualna, tParagonPol.eTypPolozky.prirazka)
         lNovaPolozka.Poradie = Me.VratPoradiePolozkaNova(lNovaPolozka)
         lNovaPolozka.SkladKarta = pKarta
         ' The "." number marks generated discount and surcharge lines.
@@ -310,7 +310,7 @@ Partial Public Class EditShopPredaj
             If lPolozka.SkladKarta.Katalog.NieZlavyAkMnozstevna AndAlso lPolozka.ZlavaMnozstevnaPercento <> 0 Then Continue For
             If Not Me.Uow.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.UplatDoklZlavuNaIndCennik AndAlso lPolozka.PovodCeny = tPol.ePovodCen.iny Then Continue For
             If lPolozka.ZmrazenaZlava Then Continue For
-            If (lPolozka.TypPolozky = tParagonPol.eTypPolozky.zlava OrElse lPolozka.TypPolozky = tParagonPol.eTypPolozky.prirazka) AndAlso lPolozka.CisloPolozky = "." Then Continue For
+            If (lPolozka.TypPolozky = tParagonPol.eTypPolozky.ZlavaIndividualna OrElse lPolozka.TypPolozky = tParagonPol.eTypPolozky.prirazka) AndAlso lPolozka.CisloPolozky = "." Then Continue For
 
             lPolozka.ZlavaIndividPercento = Me.Paragon.ZlavaIndividualnaPerc
         Next
@@ -407,7 +407,7 @@ Partial Public Class EditShopPredaj
             If Me.pbSpinEditPolozkaMnozstvo.DataBindings.Count = 0 Then
                 SpolFun.BindXpoTextEdit(Me.pbSpinEditPolozkaMnozstvo, "Vydaj", Me.Paragon.Polozky, Me.ParagonPolozka, False)
             End If
-            If Me.ParagonPolozka.MJPV?.Typ = eTypMJ.Kusova Then
+            If Me.ParagonPolozka.MJPV?.Typ = eTypMJ.PoctovaMJ Then
                 SetCalcEditKusyMjBinding("Vydaj_mj")
             Else
                 SetCalcEditKusyMjBinding("Vydaj")

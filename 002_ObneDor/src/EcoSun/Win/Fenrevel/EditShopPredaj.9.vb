@@ -88,7 +88,7 @@ Partial Public Class EditShopPredaj
                 Case tNastaveniaShopUzivatel.eAkoHladat.Cmat, tNastaveniaShopUzivatel.eAkoHladat.SkladovePMJ,
                          tNastaveniaShopUzivatel.eAkoHladat.VRK, tNastaveniaShopUzivatel.eAkoHladat.Modul4
                     LCriteria = CriteriaOperator.Parse($"{LStlpec} = ?", pVyhladat) And LCriteriaSklad And LCriteriaVariant And LCriteriaNeaktivila
-                Case tNastaveniaShopUzivatel.eAkoHladat.KodPLU
+                Case tNastaveniaShopUzivatel.eAkoHladat.PLU
                     ' KodPLU is searched only for all-digit, non-zero input, compared as an
                     ' integer. Input like "0" or "12a" gets a criterion that matches nothing.
                     If pVyhladat = IbaCisla(pVyhladat) AndAlso pVyhladat.ToInteger <> 0 Then
@@ -110,7 +110,7 @@ Partial Public Class EditShopPredaj
                 Case tNastaveniaShopUzivatel.eAkoHladat.Cmat, tNastaveniaShopUzivatel.eAkoHladat.SkladovePMJ,
                          tNastaveniaShopUzivatel.eAkoHladat.VRK, tNastaveniaShopUzivatel.eAkoHladat.Modul4
                     LCriteria = CriteriaOperator.Parse($"StartsWith({LStlpec}, ?)", pVyhladat) And LCriteriaSklad And LCriteriaVariant And LCriteriaNeaktivila
-                Case tNastaveniaShopUzivatel.eAkoHladat.KodPLU
+                Case tNastaveniaShopUzivatel.eAkoHladat.PLU
                     If pVyhladat = IbaCisla(pVyhladat) AndAlso pVyhladat.ToInteger <> 0 Then
                         LCriteria = CriteriaOperator.Parse($"StartsWith({LStlpec}, ?)", pVyhladat.ToInteger) And LCriteriaSklad And LCriteriaVariant And LCriteriaNeaktivila
                     Else
@@ -187,7 +187,7 @@ Partial Public Class EditShopPredaj
                 LCriteriaHmotnostEAN = CriteriaOperator.Parse($"({NameOf(tKarta.Sklad)} = ?) And ({NameOf(tKarta.Katalog)}.Cislo = ?)",
                                                               pSklad,
                                                               LCmatEAN.Substring(LStartCmat, LDlzkaCmat).Trim)
-            Case tNastaveniaShopUzivatel.eAkoHladat.KodPLU
+            Case tNastaveniaShopUzivatel.eAkoHladat.PLU
                 LCriteriaHmotnostEAN = CriteriaOperator.Parse($"({NameOf(tKarta.Sklad)} = ?) And ({NameOf(tKarta.CisloPLU)} = ?)",
                                                               pSklad,
                                                               LCmatEAN.Substring(LStartCmat, LDlzkaCmat).Trim)

@@ -66,7 +66,7 @@ Partial Public Class EditShopPredaj
                         pZakazatGetCmat = True
                     End If
                 End If
-            Case tNastaveniaShopUzivatel.eAkoHladat.Nazov, tNastaveniaShopUzivatel.eAkoHladat.Katalog, tNastaveniaShopUzivatel.eAkoHladat.Objednavacie
+            Case tNastaveniaShopUzivatel.eAkoHladat.Nazov, tNastaveniaShopUzivatel.eAkoHladat.KatalogoveCislo, tNastaveniaShopUzivatel.eAkoHladat.Objednavacie
                 ' Only the ordering-number search under Pelmevex is checked for ambiguity. More
                 ' than one match returns Nothing without a lookup.
                 If AplikaciaDataEcoSun.SpolocneAppData.Pelmevex And pAkoHladat = tNastaveniaShopUzivatel.eAkoHladat.Objednavacie Then
@@ -186,7 +186,7 @@ Partial Public Class EditShopPredaj
     ''' because all of them read it.
     ''' </summary>
     Private Sub BlocekNovy()
-        Paragon = Fiscal.VratParagonNovy(Uow, tParagon.eTypHlavicky.Paragon, tParagon.ePovod.Blocek)
+        Paragon = Fiscal.VratParagonNovy(Uow, tParagon.eTypHlavicky.Normalna, tParagon.ePovod.Shop)
         If ParagonReferenciaNaPovodny.IsNotEmpty Then Paragon.ParagonVratenieOriginalIdentifikacia = ParagonReferenciaNaPovodny
         Zaloha = New clsZaloha(Fiscal)
         PelmevexTerazJeUvodnaZlava = False
@@ -221,14 +221,14 @@ Partial Public Class EditShopPredaj
         Paragon.CenyNaKarte = New CenyNaKarte(True)
         PripravCenyNaKarte()
         Select Case Paragon.TypHlavicky
-            Case tParagon.eTypHlavicky.Paragon
+            Case tParagon.eTypHlavicky.Normalna
                 Select Case Paragon.Povod
-                    Case tParagon.ePovod.Blocek
+                    Case tParagon.ePovod.Shop
                         vPopis = "Suma bločku"
                     Case tParagon.ePovod.FAIS
                         vPopis = "Suma dokladu"
                 End Select
-            Case tParagon.eTypHlavicky.Faktura
+            Case tParagon.eTypHlavicky.UhradaFaktury
                 vPopis = "Úhrada faktúry"
         End Select
         ' The display shows the total less the individual discount claim. For example, 20.00 -
@@ -261,7 +261,7 @@ Partial Public Class EditShopPredaj
     Private Sub BlocekKopia()
         Dim vOriginalyParagon As tParagon = CType(Uow.FindObject(GetType(tParagon), CriteriaOperator.Parse("Oid = ?", EditParagonOid)), tParagon)
         If vOriginalyParagon IsNot Nothing Then
-            Paragon = Fiscal.VratParagonNovy(Uow, tParagon.eTypHlavicky.Paragon, vOriginalyParagon.Povod)
+            Paragon = Fiscal.VratParagonNovy(Uow, tParagon.eTypHlavicky.Normalna, vOriginalyParagon.Povod)
             If ParagonReferenciaNaPovodny.IsNotEmpty Then Paragon.ParagonVratenieOriginalIdentifikacia = ParagonReferenciaNaPovodny
             Zaloha = New clsZaloha(Fiscal)
             Fiscal.ParagonCislaNacitat()

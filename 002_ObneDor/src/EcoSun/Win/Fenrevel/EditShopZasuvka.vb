@@ -31,11 +31,11 @@ Public Class EditShopZasuvka
 		' picked.
 		Me.BindingContext(Me.EditCollection).EndCurrentEdit()
 		Select Case Me.EditZasuvka.DruhPohybu
-			Case tZasuvka.eZasuvkaPohyb.VklademZPokladne, tZasuvka.eZasuvkaPohyb.UvodnyStav, tZasuvka.eZasuvkaPohyb.Vklad, tZasuvka.eZasuvkaPohyb.VkladZLoterie, tZasuvka.eZasuvkaPohyb.KorekciaVkladFiskal, tZasuvka.eZasuvkaPohyb.KorekciaVkladData
+			Case tZasuvka.eZasuvkaPohyb.VklademZPokladne, tZasuvka.eZasuvkaPohyb.VkladUvodny, tZasuvka.eZasuvkaPohyb.Vklad, tZasuvka.eZasuvkaPohyb.VkladZLoterie, tZasuvka.eZasuvkaPohyb.VkladKorekciaFiscal, tZasuvka.eZasuvkaPohyb.VkladKorekciaData
 				' An entry holds only one side. Switching kind clears the amount typed on the
 				' other side.
 				BCalcEditPrijem.Enabled = True : BCalcEditVydaj.Enabled = False : Me.EditZasuvka.Vydaj = 0
-			Case tZasuvka.eZasuvkaPohyb.MalaPokladna, tZasuvka.eZasuvkaPohyb.PrevodHotovosti, tZasuvka.eZasuvkaPohyb.Vyber, tZasuvka.eZasuvkaPohyb.VyberNaLoteriu, tZasuvka.eZasuvkaPohyb.VyberNaVklady, tZasuvka.eZasuvkaPohyb.VyberBezhotovostnejPlatby, tZasuvka.eZasuvkaPohyb.KorekciaVyberFiskal, tZasuvka.eZasuvkaPohyb.KorekciaVyberData
+			Case tZasuvka.eZasuvkaPohyb.MalaPokladna, tZasuvka.eZasuvkaPohyb.PrevodHotovosti, tZasuvka.eZasuvkaPohyb.Vyber, tZasuvka.eZasuvkaPohyb.VyberNaLoteriu, tZasuvka.eZasuvkaPohyb.VyberNaVklady, tZasuvka.eZasuvkaPohyb.VyberTrzbaBezhotovost, tZasuvka.eZasuvkaPohyb.VyberKorekciaFiscal, tZasuvka.eZasuvkaPohyb.VyberKorekciaData
 				BCalcEditPrijem.Enabled = False : BCalcEditVydaj.Enabled = True : Me.EditZasuvka.Prijem = 0
 		End Select
 	End Sub
@@ -46,15 +46,15 @@ Public Class EditShopZasuvka
 		Dim niecoSaDeje As Boolean = False
 		WaitForStartApp(True, "Fiškálna tlačiareň pracuje...", "ČP", Nothing, Nothing, False)
 		Select Case Me.EditZasuvka.DruhPohybu
-			Case tZasuvka.eZasuvkaPohyb.UvodnyStav, tZasuvka.eZasuvkaPohyb.VkladZLoterie
+			Case tZasuvka.eZasuvkaPohyb.VkladUvodny, tZasuvka.eZasuvkaPohyb.VkladZLoterie
 				niecoSaDeje = Fiscal.ZasuvkaVklad(Me.EditZasuvka.Prijem, Me.EditZasuvka.Poznamka)
 			Case tZasuvka.eZasuvkaPohyb.Vklad
 				niecoSaDeje = Fiscal.ZasuvkaVklad(Me.EditZasuvka.Prijem, "Úvodný denný vklad")
-			Case tZasuvka.eZasuvkaPohyb.KorekciaVkladFiskal
+			Case tZasuvka.eZasuvkaPohyb.VkladKorekciaFiscal
 				niecoSaDeje = Fiscal.ZasuvkaVklad(Me.EditZasuvka.Prijem, "Korekcia - fiškál")
-			Case tZasuvka.eZasuvkaPohyb.MalaPokladna, tZasuvka.eZasuvkaPohyb.PrevodHotovosti, tZasuvka.eZasuvkaPohyb.Vyber, tZasuvka.eZasuvkaPohyb.VyberNaLoteriu, tZasuvka.eZasuvkaPohyb.VyberNaVklady, tZasuvka.eZasuvkaPohyb.VyberBezhotovostnejPlatby
+			Case tZasuvka.eZasuvkaPohyb.MalaPokladna, tZasuvka.eZasuvkaPohyb.PrevodHotovosti, tZasuvka.eZasuvkaPohyb.Vyber, tZasuvka.eZasuvkaPohyb.VyberNaLoteriu, tZasuvka.eZasuvkaPohyb.VyberNaVklady, tZasuvka.eZasuvkaPohyb.VyberTrzbaBezhotovost
 				niecoSaDeje = Fiscal.ZasuvkaVyber(Me.EditZasuvka.Vydaj, Me.EditZasuvka.Poznamka)
-			Case tZasuvka.eZasuvkaPohyb.KorekciaVyberFiskal
+			Case tZasuvka.eZasuvkaPohyb.VyberKorekciaFiscal
 				niecoSaDeje = Fiscal.ZasuvkaVyber(Me.EditZasuvka.Vydaj, "Korekcia - fiškál")
 		End Select
 		WaitForStartApp(False, "PS", "ČP", Nothing, Nothing, False)
@@ -66,7 +66,7 @@ Public Class EditShopZasuvka
 	''' </summary>
 	Private Function Validator() As Boolean
 		Dim vsetkoOK As Boolean = True
-		If Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.KorekciaVkladData Or Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.KorekciaVyberData Or Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.KorekciaVkladFiskal Or Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.KorekciaVyberFiskal Then Return True
+		If Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.VkladKorekciaData Or Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.VyberKorekciaData Or Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.VkladKorekciaFiscal Or Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.VyberKorekciaFiscal Then Return True
 		If Fiscal.TypFiscal = FiscalEcoSun.eTypFiscal.RemoteFiscal Then Return True
 		Dim ZKasa As Decimal = Fiscal.TotalZaDenPredaj
 		Dim VkladVybery As Decimal = Fiscal.TotalZaDenVklad + Fiscal.TotalZaDenUhradaFaktury
@@ -88,7 +88,7 @@ Public Class EditShopZasuvka
 	End Sub
 	Private Sub InitProperties()
 		Me.BindImageComboBoxEditEnum(BLookUpDpohz, GetType(tZasuvka.eZasuvkaPohyb), "DruhPohybu", False)
-		BLookUpDpohz.OdstranItem(CType(tZasuvka.eZasuvkaPohyb.UvodnyStav, [Enum]))
+		BLookUpDpohz.OdstranItem(CType(tZasuvka.eZasuvkaPohyb.VkladUvodny, [Enum]))
 		BLookUpDpohz.OdstranItem(CType(tZasuvka.eZasuvkaPohyb.VklademZPokladne, [Enum]))
 		BLookUpDpohz.OdstranItem(CType(tZasuvka.eZasuvkaPohyb.MalaPokladna, [Enum]))
 		BLookUpDpohz.OdstranItem(CType(tZasuvka.eZasuvkaPohyb.VyberNaLoteriu, [Enum]))
@@ -96,8 +96,8 @@ Public Class EditShopZasuvka
 		' Vklad stays selectable only if an entry of that kind without a daily closure document
 		' exists for this printer's DKP.
 		If Not New XPQuery(Of tZasuvka)(Me.EditUnitOfWork).Where(Function(x) x.DKP = Fiscal.DKP And x.DokladDennejUzavierky Is Nothing And x.DruhPohybu = tZasuvka.eZasuvkaPohyb.Vklad).Any Then BLookUpDpohz.OdstranItem(CType(tZasuvka.eZasuvkaPohyb.Vklad, [Enum]))
-		If Not AplikaciaData.Nastavenia.GlobalShop.ZasuvkaEvidovatBezhotovost Then BLookUpDpohz.OdstranItem(CType(tZasuvka.eZasuvkaPohyb.VyberBezhotovostnejPlatby, [Enum]))
-		If Not Systemove.ServisnyMod Then BLookUpDpohz.OdstranItem(CType(tZasuvka.eZasuvkaPohyb.KorekciaVkladFiskal, [Enum]), CType(tZasuvka.eZasuvkaPohyb.KorekciaVyberFiskal, [Enum]), CType(tZasuvka.eZasuvkaPohyb.KorekciaVkladData, [Enum]), CType(tZasuvka.eZasuvkaPohyb.KorekciaVyberData, [Enum]))
+		If Not AplikaciaData.Nastavenia.GlobalShop.ZasuvkaEvidovatBezhotovost Then BLookUpDpohz.OdstranItem(CType(tZasuvka.eZasuvkaPohyb.VyberTrzbaBezhotovost, [Enum]))
+		If Not Systemove.ServisnyMod Then BLookUpDpohz.OdstranItem(CType(tZasuvka.eZasuvkaPohyb.VkladKorekciaFiscal, [Enum]), CType(tZasuvka.eZasuvkaPohyb.VyberKorekciaFiscal, [Enum]), CType(tZasuvka.eZasuvkaPohyb.VkladKorekciaData, [Enum]), CType(tZasuvka.eZasuvkaPohyb.VyberKorekciaData, [Enum]))
 
 		Me.BindXpoTextEdit(Me.BCalcEditPrijem, "Prijem")
 		Me.BindXpoTextEdit(Me.BCalcEditVydaj, "Vydaj")
@@ -119,7 +119,7 @@ Public Class EditShopZasuvka
 		If Me.EditZasuvka.Stav <> "U"c Then
 			' Data corrections never reach the printer. They are marked printed at once and get a
 			' fixed note.
-			If Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.KorekciaVkladData Or Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.KorekciaVyberData Then
+			If Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.VkladKorekciaData Or Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.VyberKorekciaData Then
 				Me.EditZasuvka.Poznamka = "Korekcia - dáta"
 				Me.EditZasuvka.Stav = "U"c
 				Me.EditZasuvka.DatumUzatvorenia = Now
@@ -152,7 +152,7 @@ Public Class EditShopZasuvka
 	''' whatever the printer answered.
 	''' </summary>
 	Public Overrides Function Save(ByVal TypSave As SavedType) As Boolean
-		If Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.KorekciaVkladFiskal Or Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.KorekciaVyberFiskal Then
+		If Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.VkladKorekciaFiscal Or Me.EditZasuvka.DruhPohybu = tZasuvka.eZasuvkaPohyb.VyberKorekciaFiscal Then
 			Tlac()
 			Return True
 		Else

@@ -21,12 +21,12 @@ Partial Public Class ShopZasuvkaStav
             ' check box only matters for the running day.
             If Uzavierka Is Nothing Then
                 If (BCheckEditLenDnesne.Checked = True) Then
-                    Return FiscalEcoSun.ZasuvkaStav.eTyp.KumulDnesok__
+                    Return FiscalEcoSun.ZasuvkaStav.eTyp.Dnesny
                 Else
-                    Return FiscalEcoSun.ZasuvkaStav.eTyp.AktualnyStav__
+                    Return FiscalEcoSun.ZasuvkaStav.eTyp.Celkovy
                 End If
             Else
-                Return FiscalEcoSun.ZasuvkaStav.eTyp.StavKoncaDna__
+                Return FiscalEcoSun.ZasuvkaStav.eTyp.ZaUzavierku
             End If
 
         End Get
@@ -44,7 +44,7 @@ Partial Public Class ShopZasuvkaStav
                 If Uzavierka Is Nothing Then
                     ' The flag is True only for the running day's current state. It is False when
                     ' only today's totals are requested.
-                    _Stav = Fiscal.ZasuvkaVratStav(Uow, (TypStavuOkno = FiscalEcoSun.ZasuvkaStav.eTyp.AktualnyStav__))
+                    _Stav = Fiscal.ZasuvkaVratStav(Uow, (TypStavuOkno = FiscalEcoSun.ZasuvkaStav.eTyp.Celkovy))
                 Else
                     _Stav = Fiscal.ZasuvkaVratStav(Uzavierka)
                 End If

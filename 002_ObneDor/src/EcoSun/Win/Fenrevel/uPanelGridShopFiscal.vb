@@ -237,7 +237,7 @@ Public Class uPanelGridShopFiscal
             Frm = New ShopPredajZodpovedny(pAWE, pParagon, pParentForm)
         End If
         If Frm.ShowDialog() <> DialogResult.OK Then
-            If pAWE.AplikaciaDataEcoSun.Nastavenia.PocitacShop.VyziadatPredavaca = tNastaveniaShopPocitac.eVyziadatPredavaca.ANO_AUTOMATICKY Then
+            If pAWE.AplikaciaDataEcoSun.Nastavenia.PocitacShop.VyziadatPredavaca = tNastaveniaShopPocitac.eVyziadatPredavaca.ZapnutePovinne Then
                 Return False
             End If
         End If
@@ -278,7 +278,7 @@ Public Class uPanelGridShopFiscal
         If Not FiscalInicializacia() Then Exit Sub
         SpolFun.WaitForStartApp(True, "Fiškálna tlačiareň pracuje...", "ČP",,, False)
         '-------------------------------------------------------------------------------------------
-        If Fiscal.TypFiscal = FiscalEcoSun.eTypFiscal.TAXIS_aSoftPRO_4_12_2020 Then
+        If Fiscal.TypFiscal = FiscalEcoSun.eTypFiscal.TaxIS Then
             Dim vRozpisDphPoBlokoch = Fiscal.VratZoznamBlockov
             PozeradloChyba += $"{Fiscal.BlockyRozpisDphDoPoznamkyTaxIS(vRozpisDphPoBlokoch)}{NL}"
         End If
@@ -296,18 +296,18 @@ Public Class uPanelGridShopFiscal
     End Sub
     Friend Sub TlacIntervalovaUzavierka()
         Dim tmpTyp As FiscalEcoSun.eTypFiscal = ADE.Nastavenia.PocitacShop.FiscalTyp
-        Dim tmpVyzadovatIU As Boolean = {FiscalEcoSun.eTypFiscal.SPT_Edge_VFP, FiscalEcoSun.eTypFiscal.Elcom}.Contains(tmpTyp)
-        Dim tmpAjParagonyBezUzavierky As Boolean = (tmpTyp <> FiscalEcoSun.eTypFiscal.TAXIS_aSoftPRO_4_12_2020)
+        Dim tmpVyzadovatIU As Boolean = {FiscalEcoSun.eTypFiscal.FiskalProTX, FiscalEcoSun.eTypFiscal.ElcomEFox}.Contains(tmpTyp)
+        Dim tmpAjParagonyBezUzavierky As Boolean = (tmpTyp <> FiscalEcoSun.eTypFiscal.TaxIS)
         Dim frm As New ShopUzavierkaIntervalova(AWE, Me.ParentForm, tmpVyzadovatIU, tmpAjParagonyBezUzavierky)
         Dim bRes As Boolean
         Dim PozeradloChyba As String = String.Empty
         '-------------------------------------------------------------------------------------------
         If Not FiscalInicializacia() Then Exit Sub
-        If {FiscalEcoSun.eTypFiscal.Elcom, FiscalEcoSun.eTypFiscal.FPrint_TT21F}.Contains(tmpTyp) Then
+        If {FiscalEcoSun.eTypFiscal.ElcomEFox, FiscalEcoSun.eTypFiscal.FPrint_TT21F}.Contains(tmpTyp) Then
             Info.Zakaz($"Typ pokladne {tmpTyp.GetDescription} nepodporuje intervalovú uzávierku")
             Exit Sub
         End If
-        If tmpTyp = FiscalEcoSun.eTypFiscal.SPT_Edge_VFP AndAlso Not Systemove.JePocitacPripojenyNaInternet Then
+        If tmpTyp = FiscalEcoSun.eTypFiscal.FiskalProTX AndAlso Not Systemove.JePocitacPripojenyNaInternet Then
             Info.Zakaz($"Typ pokladne {tmpTyp.GetDescription} sťahuje údaje pre intervalovú uzávierku cez portál FiskalPRO a teda vyžaduje pripojenie na internet.",
                        "Pripojenie na internet nebolo nájdené.")
             Exit Sub
@@ -315,7 +315,7 @@ Public Class uPanelGridShopFiscal
         If frm.ShowDialog <> DialogResult.OK Then Exit Sub
         SpolFun.WaitForStartApp(True, "Fiškálna tlačiareň pracuje...", "ČP",,, False)
         '-------------------------------------------------------------------------------------------
-        If Fiscal.TypFiscal = FiscalEcoSun.eTypFiscal.TAXIS_aSoftPRO_4_12_2020 Then
+        If Fiscal.TypFiscal = FiscalEcoSun.eTypFiscal.TaxIS Then
             Dim vRozpisDphPoBlokoch = Fiscal.VratZoznamBlockov(frm.DatumOd, frm.DatumDo, frm.AjParagonyBezUzavierky)
             PozeradloChyba += $"{Fiscal.BlockyRozpisDphDoPoznamkyTaxIS(vRozpisDphPoBlokoch)}{NL}"
         End If
@@ -335,7 +335,7 @@ Public Class uPanelGridShopFiscal
         Dim bRes As Boolean
         Dim ErrMsg As String
         SpolFun.WaitForStartApp(True, "Fiškálna tlačiareň pracuje...", "ČP",,, False)
-        Dim Typ As ShopPrehladTovaroveSkupiny.eTyp = If(frm.PoSkladoch, ShopPrehladTovaroveSkupiny.eTyp.SKLADY, ShopPrehladTovaroveSkupiny.eTyp.TOVAROVE_SKUPINY)
+        Dim Typ As ShopPrehladTovaroveSkupiny.eTyp = If(frm.PoSkladoch, ShopPrehladTovaroveSkupiny.eTyp.SKLADY, ShopPrehladTovaroveSkupiny.eTyp.TovaroveSkupiny)
         Dim VYSTUP As New ShopPrehladTovaroveSkupiny(ADE, frm.DatumOd.Date, frm.DatumDo.Date, Typ, frm.Sumarne, frm.DKP)
         ErrMsg = VYSTUP.VratText
         bRes = Fiscal.PriamaTlac(ErrMsg)
@@ -432,7 +432,7 @@ Public Class uPanelGridShopFiscal
         Select Case ADE.Nastavenia.PocitacShop.TerminalTyp
             Case FiscalEcoSun.eTypTerminal.AXA
                 platobnyTerminal = New PlatobnyTerminalAXA(ADE, ADE.Nastavenia.PocitacShop.TerminalAxaLanServer, ADE.Nastavenia.PocitacShop.TerminalAxaLanPort, ADE.Nastavenia.PocitacShop.TerminalAxaAplikaciaID, ADE.Nastavenia.PocitacShop.TerminalAxaPosID, ADE.Nastavenia.PocitacShop.TerminalAxaDebug)
-            Case FiscalEcoSun.eTypTerminal.SONET
+            Case FiscalEcoSun.eTypTerminal.SonetECR2
                 platobnyTerminal = New PlatobnyTerminalSonet(ADE)
             Case Else
                 platobnyTerminal = Nothing

@@ -285,7 +285,7 @@ Namespace EcoSun.Win.Fenrevel
         ''' </summary>
         Private Sub BarButtonItemTerminalDodatocneUzatvorenie_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemTerminalDodatocneUzatvorenie.ItemClick
             Dim Ok As Boolean
-            If ADE.Nastavenia.PocitacShop.TerminalTyp = FiscalEcoSun.eTypTerminal.NoTerminal Then
+            If ADE.Nastavenia.PocitacShop.TerminalTyp = FiscalEcoSun.eTypTerminal.Nedefinovany Then
                 Zakaz(String.Format("Pri termináli ""{0}"" nie dodatočné uzatvorenie možné", EnumHelper.GetDescription(ADE.Nastavenia.PocitacShop.TerminalTyp)))
             ElseIf VratEditParagon() Is Nothing Then
                 Zakaz("Žiadny bloček - je potrebné stáť kurzorom na bločku (mať označený bloček), ktorý sa má uzavrieť")
@@ -301,7 +301,7 @@ Namespace EcoSun.Win.Fenrevel
                         PlatobnyTerminal = New PlatobnyTerminalAXA(ADE,
                                 ADE.Nastavenia.PocitacShop.TerminalAxaLanServer, ADE.Nastavenia.PocitacShop.TerminalAxaLanPort, ADE.Nastavenia.PocitacShop.TerminalAxaAplikaciaID, ADE.Nastavenia.PocitacShop.TerminalAxaPosID, ADE.Nastavenia.PocitacShop.TerminalAxaDebug)
                         PlatobnyTerminalNutnoOtvorit = False
-                    Case FiscalEcoSun.eTypTerminal.SONET
+                    Case FiscalEcoSun.eTypTerminal.SonetECR2
                         ' SONET can confirm the payment only through the transaction ID stored on
                         ' the receipt. The ID is checked before any terminal object is created.
                         If VratEditParagon.TerminalIdTransakcie.IsEmpty Then
@@ -340,7 +340,7 @@ Namespace EcoSun.Win.Fenrevel
                         If Ok Then
                             Ok = True
                         End If
-                    Case FiscalEcoSun.eTypTerminal.SONET
+                    Case FiscalEcoSun.eTypTerminal.SonetECR2
                         Dim PoznPotvrd As String = String.Empty
                         ' True shows the confirmation instead of printing it. This is the same
                         ' flag as zobrazNamiestoVytlac in TerminalReceiptReprint.
@@ -379,7 +379,7 @@ Namespace EcoSun.Win.Fenrevel
         ''' SONET is accepted, and the receipt must have a terminal transaction ID.
         ''' </summary>
         Private Sub TerminalReceiptReprint(zobrazNamiestoVytlac As Boolean)
-            If ADE.Nastavenia.PocitacShop.TerminalTyp <> FiscalEcoSun.eTypTerminal.SONET Then
+            If ADE.Nastavenia.PocitacShop.TerminalTyp <> FiscalEcoSun.eTypTerminal.SonetECR2 Then
                 Zakaz(String.Format("Pri termináli ""{0}"" nie je kópia podporovaná", EnumHelper.GetDescription(ADE.Nastavenia.PocitacShop.TerminalTyp)))
             ElseIf VratEditParagon() Is Nothing Then
                 Zakaz("Žiadny bloček - je potrebné stáť kurzorom na bločku (mať označený bloček), ktorému sa má vytlačiť kópia potvrdenia platby")
@@ -395,7 +395,7 @@ Namespace EcoSun.Win.Fenrevel
                     Case FiscalEcoSun.eTypTerminal.AXA
                         PlatobnyTerminal = New PlatobnyTerminalAXA(ADE,
                                                                    ADE.Nastavenia.PocitacShop.TerminalAxaLanServer, ADE.Nastavenia.PocitacShop.TerminalAxaLanPort, ADE.Nastavenia.PocitacShop.TerminalAxaAplikaciaID, ADE.Nastavenia.PocitacShop.TerminalAxaPosID, ADE.Nastavenia.PocitacShop.TerminalAxaDebug)
-                    Case FiscalEcoSun.eTypTerminal.SONET
+                    Case FiscalEcoSun.eTypTerminal.SonetECR2
                         PlatobnyTerminal = New PlatobnyTerminalSonet(ADE)
                     Case Else
                         PlatobnyTerminal = Nothing

@@ -194,7 +194,7 @@ Partial Public Class uPanelGridShopPredaj
 
         ' In the Kompletne view the user's own register is preselected instead of the grid filter
         ' value.
-        Dim dkp = If(TypZobrazeniaGridu = eTypZobrazeniaGridu.Kompletne, mojeDKP, Convert.ToString(BarEditItemBlockyDKPFilter.EditValue))
+        Dim dkp = If(TypZobrazeniaGridu = eTypZobrazeniaGridu.Predaj, mojeDKP, Convert.ToString(BarEditItemBlockyDKPFilter.EditValue))
         Dim obdobie = Convert.ToString(BarEditItemBlockyObdobieFilter.EditValue)
         Dim HoraniceDatumov = ADE.ROT.AppRok
         Dim datumOd = HoraniceDatumov.RokuZaciatok.[Date]

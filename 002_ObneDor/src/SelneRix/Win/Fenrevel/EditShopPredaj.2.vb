@@ -18,6 +18,10 @@ Namespace EcoSun.Win.Fenrevel
             Zaneprazdnene
             Uzatvorene
             Externe
+            ' s17g002w: the modes EditShopPredaj.2's OknoMod setter cases (receipt, sale, storno)
+            Prijem
+            Prodej
+            Storno
         End Enum
 
         ''' <summary>

@@ -35,7 +35,7 @@ Namespace EcoSun.Win.Fenrevel
          For Each polBezUprav As tParagonPol In Me.Paragon.Polozky
             If polBezUprav.SkladKarta?.Katalog?.KartaSkupina Is Nothing Then Continue For
             If polBezUprav.TypPolozky = tParagonPol.eTypPolozky.DPH_Uprava _
-               Or polBezUprav.TypPolozky = tParagonPol.eTypPolozky.Zrusena Then
+               Or polBezUprav.TypPolozky = tParagonPol.eTypPolozky.Storno Then
             Else
                Dim kandida = From sku As tZakaznickaKartaTypSkupina In CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKarta.Typ.Skupiny
                              Where sku.ObsahujeSkupinu(polBezUprav.SkladKarta.Katalog.KartaSkupina)
@@ -56,7 +56,7 @@ Namespace EcoSun.Win.Fenrevel
          For Each polBezUprav As tParagonPol In Me.Paragon.Polozky
             If polBezUprav.SkladKarta?.Katalog?.KartaSkupina Is Nothing Then Continue For
             If polBezUprav.TypPolozky = tParagonPol.eTypPolozky.DPH_Uprava _
-                  Or polBezUprav.TypPolozky = tParagonPol.eTypPolozky.Zrusena Then
+                  Or polBezUprav.TypPolozky = tParagonPol.eTypPolozky.Storno Then
             Else
                ' Items whose catalog entry has NieZlavy set are left out, unless the shop setting
                ' allows discounts on them anyway.
@@ -130,7 +130,7 @@ Namespace EcoSun.Win.Fenrevel
 
          Dim polDarcek As New tParagonPol(CType(Me.Paragon, Data.XpoSelneRix).Uow)
          polDarcek.Paragon = Me.Paragon
-         polDarcek.TypPolozky = tParagonPol.eTypPolozky.Bezna
+         polDarcek.TypPolozky = tParagonPol.eTypPolozky.Normalna
          polDarcek.Poradie = Me.VratPoradiePolozkaNova(polDarcek)
          polDarcek.SkladKarta = darcek
          polDarcek.CisloPolozky = darcek.Katalog.Cislo
@@ -165,7 +165,7 @@ Namespace EcoSun.Win.Fenrevel
          For Each ParagonPol As tParagonPol In Me.Paragon.Polozky
             If ParagonPol.SkladKarta?.Katalog?.KartaSkupina Is Nothing Then Continue For
             If ParagonPol.TypPolozky = tParagonPol.eTypPolozky.DPH_Uprava _
-                  Or ParagonPol.TypPolozky = tParagonPol.eTypPolozky.Zrusena Then
+                  Or ParagonPol.TypPolozky = tParagonPol.eTypPolozky.Storno Then
             Else
 
                Dim kandida = From sku As tZakaznickaKartaTypSkupina In CType(Me.Paragon, tDokladFenrevelShop).ZakaznickaKarta.Typ.Skupiny

@@ -46,13 +46,13 @@ Namespace SelneRix.Win.Fenrevel
 						Dim org = paragon.ZakaznickaKarta.Organizacia
 						' Cash wins when the receipt lists both cash and card. VS_OBJ takes the
 						' receipt Uid, which ties the order back to its receipt.
-						Dim obj = New tDokladODPFV(uow) With {.Typ = dokladTyp, .OBJ = True, .PF = False, .Organizacia = org, .FakturacnaAdresa = org.FakturacnaAdresa, .AdresaDorucenia = If(org.PostovaAdresa, org.FakturacnaAdresa), .Datum = paragon.DatumUzatvorenia, .DatumDanPln = paragon.DatumUzatvorenia, .DphVypocet = If(paragon.ZadavanieCenaBezDPH, eDphVypocet.Nulta, eDphVypocet.Pouzitie),
-							.StavOBJ = tDokladOPF.eStavObjednavky.Uzatvorena, .FormaUhrady = If(paragon.Platidla.Contains("Hotovost"), eFormaUhrady.HOT, If(paragon.Platidla.Contains("PlatobnaKarta"), eFormaUhrady.PlatobnaKartaUbezPotvrdeniaUhrady, eFormaUhrady.Ine)), .VS_OBJ = paragon.Uid}
+						Dim obj = New tDokladODPFV(uow) With {.Typ = dokladTyp, .OBJ = True, .PF = False, .Organizacia = org, .FakturacnaAdresa = org.FakturacnaAdresa, .AdresaDorucenia = If(org.PostovaAdresa, org.FakturacnaAdresa), .Datum = paragon.DatumUzatvorenia, .DatumDanPln = paragon.DatumUzatvorenia, .DphVypocet = If(paragon.ZadavanieCenaBezDPH, eDphVypocet.Zdola, eDphVypocet.Zhora),
+							.StavOBJ = tDokladOPF.eStavObjednavky.Vybavena, .FormaUhrady = If(paragon.Platidla.Contains("Hotovost"), eFormaUhrady.HOT, If(paragon.Platidla.Contains("PlatobnaKarta"), eFormaUhrady.PlatobnaKarta, eFormaUhrady.Iná)), .VS_OBJ = paragon.Uid}
 						' A return is saved as a cancelled credit note, with the originating
 						' receipt's UID kept in the note as RTF.
 						If vratenie Then
 							obj.Dobropis = True
-							obj.StavOBJ = tDokladOPF.eStavObjednavky.Stornovana
+							obj.StavOBJ = tDokladOPF.eStavObjednavky.Storno
 							obj.Poznamka = Retazce.Text2Rtf(UIDPovParagon)
 						End If
 						'Naplnenie cien vrátane DPH na zákazníckej karte
