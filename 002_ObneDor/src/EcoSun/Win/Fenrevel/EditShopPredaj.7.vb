@@ -492,14 +492,14 @@ Partial Public Class EditShopPredaj
                 Vlastnik += $", obrat{VstupPeriodUdaj}: {Paragon.ZakaznickaKartaObrat:C2}, nárok na zľavu: {Paragon.ZakaznickaKartaNarok:C2}"
             Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.Vernostna
                 Vlastnik += $", obrat: {Paragon.ZakaznickaKartaObrat:C2}, nárok na zľavu: {Paragon.ZakaznickaKartaNarok:C2}"
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.Darcekova
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.KumulovanaBodyDarceky
                 ' The gift claim is a count, so it is shown without decimals.
                 Vlastnik += $", obrat{VstupPeriodUdaj}: {Paragon.ZakaznickaKartaObrat:C2}, nárok na darček: {Paragon.ZakaznickaKartaNarok:N0}"
             Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.Sumbalicek
                 Vlastnik += $", obrat: {Paragon.ZakaznickaKartaObrat:C2}, nárok na zľavu: {Paragon.ZakaznickaKartaNarok:C2}"
             Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.SumKarta
                 Vlastnik += $", obrat{VstupPeriodUdaj}: {Paragon.ZakaznickaKartaObrat:C2}, nárok na zľavu: {Paragon.ZakaznickaKartaNarok:C2}"
-            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.PelmevexNasiaka
+            Case tNastaveniaShopGlobal.eZakaznickeKartyTyp.Pelmevex
                 If Me.ZakaznickaKartaPelmevexUvodnyRezim Then
                     Vlastnik += $", úvodné body: {Paragon.ZakaznickaKartaObrat:N1}"
                 Else
