@@ -50,7 +50,7 @@ Partial Public Class TlacakFifoWelbenex
     InitializeComponent()
 
     ' Only this constructor switches printing to Formular and takes the panel from the parameters.
-    Me.TypTlacenia = eTypTlaceniaTlacak.Formular
+    Me.TypTlacenia = eTypTlaceniaTlacak.Report
     panel = lParamParEcoSun.Panel
   End Sub
 
@@ -142,7 +142,7 @@ Partial Public Class TlacakFifoWelbenex
   ''' nothing.
   ''' </summary>
   Public Overrides Sub ChcemPridatVlastne()
-    If oTlacakTree.TypStav = eTypStav.Go1 Then
+    If oTlacakTree.TypStav = eTypStav.MaVlastne Then
 
       Dim nnn As Integer = oTlacakTree.ParentIndex
       Select Case nnn

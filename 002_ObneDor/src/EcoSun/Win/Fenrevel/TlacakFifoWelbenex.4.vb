@@ -65,8 +65,8 @@ Partial Public Class TlacakFifoWelbenex
         Dim polie_nove = (From line In polie_pom
                           Select New tTlacakFifoWelbenex(Uow) With {
                               .KartaOID = line.KartaOID,
-                              .KartaCmat = line.KartaCmat,
-                              .KartaNazov = line.KartaNazov,
+                              .KartaCmat = line.Cmat,
+                              .KartaNazov = line.Nazov,
                               .Sklad = line.Sklad,
                               .DatumK = Prepocet,
                               .DatumOD = OdDatum,

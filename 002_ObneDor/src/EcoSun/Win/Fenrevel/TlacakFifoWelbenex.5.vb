@@ -31,11 +31,11 @@ Partial Public Class TlacakFifoWelbenex
         ' The projection copies only the five grouping keys onto new rows. Any field the sums
         ' below need must also be copied here.
         Dim LL2 As List(Of tTlacakFifoWelbenex) = (From x In LL Select New tTlacakFifoWelbenex(Uow) With {
-         .KartaJkpov = x.KartaJkpov,
+         .KartaJkpov = x.Jkpov,
          .RokFifo = x.RokFifo,
          .RokMes = x.RokMes,
          .RokMesS = x.RokMesS,
-         .DatumK = x.DatumK}).ToList
+         .DatumK = PrepDat}).ToList
 
         ' One row per stock card and period key, meaning the five fields KartaJkpov, RokFifo,
         ' RokMes, RokMesS and DatumK. Kusy is the quantity left, received minus issued, so it goes
@@ -67,9 +67,9 @@ Partial Public Class TlacakFifoWelbenex
         ' Field-by-field copy. A field added to the row types has to be added here and in
         ' TlacakFifoV and TlacakFifoP, or it stays at its default in the printout.
         Dim tFif As List(Of tTlacakFifoWelbenex) = (From e In LL
-                             Select New tTlacakFifoWelbenex With {
-                                 .DatumK = e.DatumK,
-                                 .KartaJkpov = e.KartaJkpov,
+                             Select New tTlacakFifoWelbenex(Uow) With {
+                                 .DatumK = PrepDat,
+                                 .KartaJkpov = e.Jkpov,
                                  .RokFifo = e.RokFifo,
                                  .RokMes = e.RokMes,
                                  .RokMesS = e.RokMesS,
@@ -106,8 +106,8 @@ Partial Public Class TlacakFifoWelbenex
                                  .Zakazka_Sloupec = e.Zakazka_Sloupec,
                                  .Zakazka_Spc = e.Zakazka_Spc,
                                  .CUplis = e.CUplis,
-                                 .CenaBezDph = e.CenaBezDph,
-                                 .CenaSDph = e.CenaSDph,
+                                 .CenaBezDph = e.CenaBez,
+                                 .CenaSDph = e.CenaDph,
                                  .Num1 = e.Num1,
                                  .Num2 = e.Num2,
                                  .Derived_Spc = e.Derived_Spc
@@ -130,9 +130,9 @@ Partial Public Class TlacakFifoWelbenex
         ' than KonDat's own time fall outside the range.
         Dim LL As List(Of tPomFifoV) = (From x In Uow.Query(Of tPomFifoV)() Where x.Datum >= PocDat And x.Datum <= KonDat Select x).Where(Function(x) x.Datum >= PocDat And x.Datum <= KonDat).ToList
         Dim tFif As List(Of tTlacakFifoWelbenex) = (From e In LL
-                             Select New tTlacakFifoWelbenex With {
-                                     .DatumK = e.DatumK,
-                                     .KartaJkpov = e.KartaJkpov,
+                             Select New tTlacakFifoWelbenex(Uow) With {
+                                     .DatumK = PrepDat,
+                                     .KartaJkpov = e.Jkpov,
                                      .RokFifo = e.RokFifo,
                                      .RokMes = e.RokMes,
                                      .RokMesS = e.RokMesS,
@@ -169,8 +169,8 @@ Partial Public Class TlacakFifoWelbenex
                                      .Zakazka_Sloupec = e.Zakazka_Sloupec,
                                      .Zakazka_Spc = e.Zakazka_Spc,
                                      .CUplis = e.CUplis,
-                                     .CenaBezDph = e.CenaBezDph,
-                                     .CenaSDph = e.CenaSDph,
+                                     .CenaBezDph = e.CenaBez,
+                                     .CenaSDph = e.CenaDph,
                                      .Num1 = e.Num1,
                                      .Num2 = e.Num2,
                                      .Derived_Spc = e.Derived_Spc
@@ -192,9 +192,9 @@ Partial Public Class TlacakFifoWelbenex
         ' Same inclusive range as in TlacakFifoV, applied to tPomFifoP records.
         Dim LL As List(Of tPomFifoP) = (From x In Uow.Query(Of tPomFifoP)() Where x.Datum >= PocDat And x.Datum <= KonDat Select x).Where(Function(x) x.Datum >= PocDat And x.Datum <= KonDat).ToList
         Dim tFif As List(Of tTlacakFifoWelbenex) = (From e In LL
-                             Select New tTlacakFifoWelbenex With {
-                                        .DatumK = e.DatumK,
-                                        .KartaJkpov = e.KartaJkpov,
+                             Select New tTlacakFifoWelbenex(Uow) With {
+                                        .DatumK = PrepDat,
+                                        .KartaJkpov = e.Jkpov,
                                         .RokFifo = e.RokFifo,
                                         .RokMes = e.RokMes,
                                         .RokMesS = e.RokMesS,
@@ -231,8 +231,8 @@ Partial Public Class TlacakFifoWelbenex
                                         .Zakazka_Sloupec = e.Zakazka_Sloupec,
                                         .Zakazka_Spc = e.Zakazka_Spc,
                                         .CUplis = e.CUplis,
-                                        .CenaBezDph = e.CenaBezDph,
-                                        .CenaSDph = e.CenaSDph,
+                                        .CenaBezDph = e.CenaBez,
+                                        .CenaSDph = e.CenaDph,
                                         .Num1 = e.Num1,
                                         .Num2 = e.Num2,
                                         .Derived_Spc = e.Derived_Spc

@@ -57,7 +57,7 @@ Partial Public Class TlacakFifoWelbenex
 
         Dim PFifoFColl As IList(Of tPomFifoF) = PFifoFQuery.ToList()
 
-        Dim FifoTCol As IList(Of tTlacakFifoWelbenex) = ((From x In PFifoFColl Select New tTlacakFifoWelbenex With {.IDPohybu = x.IDPohybu, .Datum = x.Datum, .Druh = x.Druh, .IDKlienta = x.IDKlienta, .Klient = x.Klient, .IčoDic = x.IčoDic, .PFifoF = x, .NCenaInt = x.CenaBez, .CenaJednPo = x.CenaDphMen, .CenaJedn = x.CenaBez, .Hmotnost = x.Hmotnost_Sum, .HmotnInt = x.Hmotnost_Sum, .CPF = x.CPF})).ToList()
+        Dim FifoTCol As IList(Of tTlacakFifoWelbenex) = ((From x In PFifoFColl Select New tTlacakFifoWelbenex(Uow) With {.IDPohybu = x.IDPohybu, .Datum = x.Datum, .Druh = x.Druh, .IDKlienta = x.IDKlienta, .Klient = x.Klient, .IčoDic = x.IčoDic, .PFifoF = x, .NCenaInt = x.CenaBez, .CenaJednPo = x.CenaDph, .CenaJedn = x.CenaBez, .Hmotnost = x.Hmotnost_Sum, .HmotnInt = x.Hmotnost_Sum, .CPF = x.CPF})).ToList()
 
         ' Rows are appended, so any existing rows in col stay.
         col.AddRange(FifoTCol)

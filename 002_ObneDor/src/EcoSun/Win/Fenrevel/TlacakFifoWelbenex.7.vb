@@ -133,7 +133,7 @@ Namespace EcoSun.Win.Fenrevel
                     Cakaj(True, "4/8. VI " & RounderKeep)
                     PrepocetFifoVI(oCoSkladom2.Where(Function(a) DoklFiltraPredajnyFifo.Invoke(a)).ToList, iDesatiny, RounderKeep, oUoRoka)
                     Cakaj(True, "5/8. PE " & RounderKeep)
-                    PrepocetFifoPE(oCoSkladom2.Where(Function(a) a.DokladFS IsNot Nothing And DirectCast(a.DokladFS, ObneDor.EcoSun.Data.tDokladFenrevelShop).Tpoh = eTpoh.Prevodka).ToList, iDesatiny, RounderKeep, oUoRoka)
+                    PrepocetFifoPE(oCoSkladom2.Where(Function(a) a.DokladFS IsNot Nothing And DirectCast(a.DokladFS, ObneDor.EcoSun.Data.tDokladFenrevelShop).Tpoh = eTpoh.PE).ToList, iDesatiny, RounderKeep, oUoRoka)
                     Cakaj(True, "6/8. PI " & RounderKeep)
                     PrepocetFifoPI(oCoSkladom2.Where(Function(a) DoklFiltraPrijmovySklad.Invoke(a)).ToList, iDesatiny, RounderKeep, oUoRoka)
                     Cakaj(True, "7/8. FifoF " & RounderKeep)

@@ -45,7 +45,7 @@ Partial Public Class TlacakFifoWelbenex : Inherits TlacakSelneRix
         '------------------------------------------
         '--------- Checkedboxy pre vyber dokladov VI 
         Dim QDokladyVI = (From DokladyVI In qD
-                          Where DokladyVI.Nazov IsNot Nothing AndAlso DokladyVI.TypPohybu IsNot Nothing AndAlso DokladyVI.TypPohybu.Tpoh = SkladTypPohybuEnum.VI
+                          Where DokladyVI.Nazov IsNot Nothing AndAlso DokladyVI.TypPohybu IsNot Nothing AndAlso DokladyVI.TypPohybu.Tpoh = eTpoh.VI
                           Group By Nazov = DokladyVI.Nazov, Kod = DokladyVI.Kod Into rpg = Group
                           Select Kod, Nazov).ToList()
         ' Only the code is shown. Types with no name or no movement type, or with a movement type
@@ -56,7 +56,7 @@ Partial Public Class TlacakFifoWelbenex : Inherits TlacakSelneRix
         '------------------------------------------
         '--------- Checkedboxy pre vyber dokladov PI 
         Dim QDokladyPI = (From DokladyPI In q
-                          Where DokladyPI.Nazov IsNot Nothing AndAlso DokladyPI.TypPohybu IsNot Nothing AndAlso DokladyPI.TypPohybu.Tpoh = SkladTypPohybuEnum.PI
+                          Where DokladyPI.Nazov IsNot Nothing AndAlso DokladyPI.TypPohybu IsNot Nothing AndAlso DokladyPI.TypPohybu.Tpoh = eTpoh.PI
                           Group By Nazov = DokladyPI.Nazov, Kod = DokladyPI.Kod Into rpg = Group
                           Select Kod, Nazov).ToList()
         For Each MdokladyPI In QDokladyPI.OrderBy(Function(x) x.Kod)
