@@ -823,6 +823,12 @@ Public Enum eDelenieStav 'RC.Delenie POLE StavDelenia
     Zaradené = 1
     Hotové = 2
     <Description("Prijaté na sklad")> PrijatéNaSklad = 3
+    ' s17g002y: the shipment states of the other version (002 uPanelGridExpediciaSarze's state filter: no DL, DL being
+    ' made, DL created, DL sent); no state of a cutting record means the same
+    <Browsable(False)> none = 4
+    <Browsable(False)> NaDLSpracuje = 5
+    <Browsable(False)> NaDLBazeCreated = 6
+    <Browsable(False)> NaDLOdoslane = 7
 End Enum
 
 #Region "Rodné čísla"

@@ -10,4 +10,6 @@ Public Enum eSposobOceneniaPoloziekObj
 	PodlaOBJ
     ' r5c: TBGDocuxWatcher (014) names
     ZKositeru = 2
+    ' s17g002y: name of the other version (002 uPanelGridExpediciaSarze); not PodlaFA, so the order's price is taken
+    <System.ComponentModel.Browsable(False)> podla_zaznamu = 3
 End Enum

@@ -18,7 +18,7 @@ Public Class EditShopZasuvka
 	End Property
 	Private ReadOnly Property Fiscal As FiscalEcoSun
 		Get
-			Return SpolocneAppDataEcoSun.Fiscal
+			Return ADE.SpolocneAppDataEcoSun.Fiscal
 		End Get
 	End Property
 	Private ReadOnly Property ADE As AplikaciaDataEcosun

@@ -83,13 +83,13 @@ Public Class uPanelGridDelenie
 
             ' Records not in 'Hotové' are skipped without a message. The warning appears only when
             ' none of them qualify.
-            If Not vyber.Cast(Of tDelenie)().Where(Function(o) o.Stav = eDelenieStav.VyporiadaneHotove).Any Then
+            If Not vyber.Cast(Of tDelenie)().Where(Function(o) o.Stav = eDelenieStav.Hotové).Any Then
                 Info.Zakaz("Žiadny z označených záznamov nie je v stave 'Hotové'")
             Else
                 ' Each record is committed in its own unit of work. If one fails, the records
                 ' before it already have their documents.
                 For Each delenie As tDelenie In vyber
-                    If delenie.Stav <> eDelenieStav.VyporiadaneHotove Then
+                    If delenie.Stav <> eDelenieStav.Hotové Then
                         Continue For
                     End If
                     GenerujPohyby(delenie, formVybr.TypVI, formVybr.TypPI)
@@ -202,7 +202,7 @@ Public Class uPanelGridDelenie
 
             ' The state change is committed together with the documents, so GenerujPV skips this
             ' record on any later run.
-            delenie.Stav = eDelenieStav.VyporiadaneNaPV
+            delenie.Stav = eDelenieStav.PrijatéNaSklad
             uowPohyby.CommitChanges()
 
             ' Positions are set on the batch states only after the first commit has saved the
@@ -242,7 +242,7 @@ Public Class uPanelGridDelenie
 
         ' Every chosen record is set to 'Hotové' whatever its current state, and the change goes
         ' straight into the panel's Uow.
-        vyber.Cast(Of tDelenie)().ToList.ForEach(Sub(o) o.Stav = eDelenieStav.VyporiadaneHotove)
+        vyber.Cast(Of tDelenie)().ToList.ForEach(Sub(o) o.Stav = eDelenieStav.Hotové)
         Uow.CommitChanges()
 
         RefreshGrid()
@@ -270,14 +270,14 @@ Public Class uPanelGridDelenie
             End If
 
             Select Case stav
-                Case eDelenieStav.Naplanovane
-                    CriteriaVyber = CriteriaOperator.Parse([String].Format("{0} =?", "Stav"), eDelenieStav.Naplanovane)
-                Case eDelenieStav.Otvorene
-                    CriteriaVyber = CriteriaOperator.Parse([String].Format("{0} =?", "Stav"), eDelenieStav.Otvorene)
-                Case eDelenieStav.VyporiadaneHotove
-                    CriteriaVyber = CriteriaOperator.Parse([String].Format("{0} =?", "Stav"), eDelenieStav.VyporiadaneHotove)
-                Case eDelenieStav.VyporiadaneNaPV
-                    CriteriaVyber = CriteriaOperator.Parse([String].Format("{0} =?", "Stav"), eDelenieStav.VyporiadaneNaPV)
+                Case eDelenieStav.Plánované
+                    CriteriaVyber = CriteriaOperator.Parse([String].Format("{0} =?", "Stav"), eDelenieStav.Plánované)
+                Case eDelenieStav.Zaradené
+                    CriteriaVyber = CriteriaOperator.Parse([String].Format("{0} =?", "Stav"), eDelenieStav.Zaradené)
+                Case eDelenieStav.Hotové
+                    CriteriaVyber = CriteriaOperator.Parse([String].Format("{0} =?", "Stav"), eDelenieStav.Hotové)
+                Case eDelenieStav.PrijatéNaSklad
+                    CriteriaVyber = CriteriaOperator.Parse([String].Format("{0} =?", "Stav"), eDelenieStav.PrijatéNaSklad)
                 ' A state not listed here gives no filter.
                 Case Else
                     CriteriaVyber = Nothing
@@ -349,25 +349,25 @@ Public Class uPanelGridDelenie
                 ' pass needs no special case.
                 For Each Item As eDatumUloha In VybraneKluce
 
-                    If Item = eDatumUloha.Yesterday Then  ' Vcera 
+                    If Item = eDatumUloha.Včera Then  ' Vcera 
                         noveKriteria = CriteriaOperator.Or(CriteriaOperator.Parse("IsOutlookIntervalYesterday(Datum)"), noveKriteria)
-                    ElseIf Item = eDatumUloha.Today Then    ' Dnes
+                    ElseIf Item = eDatumUloha.Dnes Then    ' Dnes
                         noveKriteria = CriteriaOperator.Or(CriteriaOperator.Parse("IsOutlookIntervalToday(Datum)"), noveKriteria)
-                    ElseIf Item = eDatumUloha.Tomorrow Then    ' Zajtra
+                    ElseIf Item = eDatumUloha.Zajtra Then    ' Zajtra
                         noveKriteria = CriteriaOperator.Or(CriteriaOperator.Parse("IsOutlookIntervalTomorrow(Datum)"), noveKriteria)
 
-                    ElseIf Item = eDatumUloha.ThisWeek Then    ' Tento tyzden
+                    ElseIf Item = eDatumUloha.TentoTýždeň Then    ' Tento tyzden
                         noveKriteria = CriteriaOperator.Or(CriteriaOperator.Parse("IsThisWeek(Datum)"), noveKriteria)
-                    ElseIf Item = eDatumUloha.PreviousWeek Then    ' Minuly tyzden
+                    ElseIf Item = eDatumUloha.MinulýTýždeň Then    ' Minuly tyzden
                         noveKriteria = CriteriaOperator.Or(CriteriaOperator.Parse("IsOutlookIntervalLastWeek(Datum)"), noveKriteria)
-                    ElseIf Item = eDatumUloha.NextWeek Then    ' Buduci tyzden
+                    ElseIf Item = eDatumUloha.BudúciTýždeň Then    ' Buduci tyzden
                         noveKriteria = CriteriaOperator.Or(CriteriaOperator.Parse("IsOutlookIntervalNextWeek(Datum)"), noveKriteria)
 
-                    ElseIf Item = eDatumUloha.ThisMonth Then    ' Tento mesiac
+                    ElseIf Item = eDatumUloha.TentoMesiac Then    ' Tento mesiac
                         noveKriteria = CriteriaOperator.Or(CriteriaOperator.Parse("IsThisMonth(Datum)"), noveKriteria)
-                    ElseIf Item = eDatumUloha.PreviousMonth Then    ' Minuly mesiac
+                    ElseIf Item = eDatumUloha.MinulýMesiac Then    ' Minuly mesiac
                         noveKriteria = CriteriaOperator.Or(CriteriaOperator.Parse("IsLastMonth(Datum)"), noveKriteria)
-                    ElseIf Item = eDatumUloha.NextMonth Then    ' Buduci mesiac
+                    ElseIf Item = eDatumUloha.BudúciMesiac Then    ' Buduci mesiac
                         noveKriteria = CriteriaOperator.Or(CriteriaOperator.Parse("IsNextMonth(Datum)"), noveKriteria)
                     End If
 
@@ -388,47 +388,47 @@ Public Class uPanelGridDelenie
 
             checkedItem = New DevExpress.XtraEditors.Controls.CheckedListBoxItem
             checkedItem.Value = "Včera"
-            checkedItem.Tag = eDatumUloha.Yesterday
+            checkedItem.Tag = eDatumUloha.Včera
             Zoznam.Add(checkedItem)
 
             checkedItem = New DevExpress.XtraEditors.Controls.CheckedListBoxItem
             checkedItem.Value = "Dnes"
-            checkedItem.Tag = eDatumUloha.Today
+            checkedItem.Tag = eDatumUloha.Dnes
             Zoznam.Add(checkedItem)
 
             checkedItem = New DevExpress.XtraEditors.Controls.CheckedListBoxItem
             checkedItem.Value = "Zajtra"
-            checkedItem.Tag = eDatumUloha.Tomorrow
+            checkedItem.Tag = eDatumUloha.Zajtra
             Zoznam.Add(checkedItem)
 
             checkedItem = New DevExpress.XtraEditors.Controls.CheckedListBoxItem
             checkedItem.Value = "Minulý týždeň"
-            checkedItem.Tag = eDatumUloha.PreviousWeek
+            checkedItem.Tag = eDatumUloha.MinulýTýždeň
             Zoznam.Add(checkedItem)
 
             checkedItem = New DevExpress.XtraEditors.Controls.CheckedListBoxItem
             checkedItem.Value = "Tento týždeň"
-            checkedItem.Tag = eDatumUloha.ThisWeek
+            checkedItem.Tag = eDatumUloha.TentoTýždeň
             Zoznam.Add(checkedItem)
 
             checkedItem = New DevExpress.XtraEditors.Controls.CheckedListBoxItem
             checkedItem.Value = "Budúci týždeň"
-            checkedItem.Tag = eDatumUloha.NextWeek
+            checkedItem.Tag = eDatumUloha.BudúciTýždeň
             Zoznam.Add(checkedItem)
 
             checkedItem = New DevExpress.XtraEditors.Controls.CheckedListBoxItem
             checkedItem.Value = "Minulý mesiac"
-            checkedItem.Tag = eDatumUloha.PreviousMonth
+            checkedItem.Tag = eDatumUloha.MinulýMesiac
             Zoznam.Add(checkedItem)
 
             checkedItem = New DevExpress.XtraEditors.Controls.CheckedListBoxItem
             checkedItem.Value = "Tento mesiac"
-            checkedItem.Tag = eDatumUloha.ThisMonth
+            checkedItem.Tag = eDatumUloha.TentoMesiac
             Zoznam.Add(checkedItem)
 
             checkedItem = New DevExpress.XtraEditors.Controls.CheckedListBoxItem
             checkedItem.Value = "Budúci mesiac"
-            checkedItem.Tag = eDatumUloha.NextMonth
+            checkedItem.Tag = eDatumUloha.BudúciMesiac
             Zoznam.Add(checkedItem)
 
         End Sub

@@ -223,7 +223,7 @@ Partial Public Class uPanelGridExpediciaSarze
                                        False,
                                        eSposobNapojeniaObj.CelaObjednavka,
                                        eSposobOceneniaPoloziekObj.podla_zaznamu,
-                                       eSposobUplateniaZliav.podla_objednavky,
+                                       eSposobUplateniaZliav.PodlaOBJ,
                                        Nothing,
                                        False,
                                        Nothing,
@@ -365,7 +365,7 @@ Partial Public Class uPanelGridExpediciaSarze
                 CriteriaVyber = Nothing
             Else
                 For Each i As eDatumUloha In VybraneKluce
-                    If i = eDatumUloha.vcera Then
+                    If i = eDatumUloha.Včera Then
                         formatstring = "IsOutlookIntervalYesterday(" & "Datum" & ")"
                         ' The first pass ORs with Nothing, which leaves just this one condition.
                         ' Checked periods add up with OR.
@@ -376,22 +376,22 @@ Partial Public Class uPanelGridExpediciaSarze
                     ElseIf i = eDatumUloha.zajtra Then
                         formatstring = "IsOutlookIntervalTomorrow(" & "Datum" & ")"
                         cr = CriteriaOperator.Or(CriteriaOperator.Parse(formatstring), cr)
-                    ElseIf i = eDatumUloha.tento_tyzden Then
+                    ElseIf i = eDatumUloha.TentoTýždeň Then
                         formatstring = "IsThisWeek(" & "Datum" & ")"
                         cr = CriteriaOperator.Or(CriteriaOperator.Parse(formatstring), cr)
-                    ElseIf i = eDatumUloha.minuly_tyzden Then
+                    ElseIf i = eDatumUloha.MinulýTýždeň Then
                         formatstring = "IsOutlookIntervalLastWeek(" & "Datum" & ")"
                         cr = CriteriaOperator.Or(CriteriaOperator.Parse(formatstring), cr)
-                    ElseIf i = eDatumUloha.buduci_tyzden Then
+                    ElseIf i = eDatumUloha.BudúciTýždeň Then
                         formatstring = "IsOutlookIntervalNextWeek(" & "Datum" & ")"
                         cr = CriteriaOperator.Or(CriteriaOperator.Parse(formatstring), cr)
-                    ElseIf i = eDatumUloha.tento_mesiac Then
+                    ElseIf i = eDatumUloha.TentoMesiac Then
                         formatstring = "IsThisMonth(" & "Datum" & ")"
                         cr = CriteriaOperator.Or(CriteriaOperator.Parse(formatstring), cr)
-                    ElseIf i = eDatumUloha.minuly_mesiac Then
+                    ElseIf i = eDatumUloha.MinulýMesiac Then
                         formatstring = "IsLastMonth(" & "Datum" & ")"
                         cr = CriteriaOperator.Or(CriteriaOperator.Parse(formatstring), cr)
-                    ElseIf i = eDatumUloha.buduci_mesiac Then
+                    ElseIf i = eDatumUloha.BudúciMesiac Then
                         formatstring = "IsNextMonth(" & "Datum" & ")"
                         cr = CriteriaOperator.Or(CriteriaOperator.Parse(formatstring), cr)
                     End If
@@ -405,7 +405,7 @@ Partial Public Class uPanelGridExpediciaSarze
         Public Overrides Sub NaplnZoznam()
             MyBase.NaplnZoznam()
 
-            Dim lItem = New CheckedListBoxItem With {.Value = "Včera", .Tag = eDatumUloha.vcera}
+            Dim lItem = New CheckedListBoxItem With {.Value = "Včera", .Tag = eDatumUloha.Včera}
             Zoznam.Add(lItem)
 
             lItem = New CheckedListBoxItem With {.Value = "Dnes", .Tag = eDatumUloha.dnes}
@@ -414,22 +414,22 @@ Partial Public Class uPanelGridExpediciaSarze
             lItem = New CheckedListBoxItem With {.Value = "Zajtra", .Tag = eDatumUloha.zajtra}
             Zoznam.Add(lItem)
 
-            lItem = New CheckedListBoxItem With {.Value = "Minulý týždeň", .Tag = eDatumUloha.minuly_tyzden}
+            lItem = New CheckedListBoxItem With {.Value = "Minulý týždeň", .Tag = eDatumUloha.MinulýTýždeň}
             Zoznam.Add(lItem)
 
-            lItem = New CheckedListBoxItem With {.Value = "Tento týždeň", .Tag = eDatumUloha.tento_tyzden}
+            lItem = New CheckedListBoxItem With {.Value = "Tento týždeň", .Tag = eDatumUloha.TentoTýždeň}
             Zoznam.Add(lItem)
 
-            lItem = New CheckedListBoxItem With {.Value = "Budúci týždeň", .Tag = eDatumUloha.buduci_tyzden}
+            lItem = New CheckedListBoxItem With {.Value = "Budúci týždeň", .Tag = eDatumUloha.BudúciTýždeň}
             Zoznam.Add(lItem)
 
-            lItem = New CheckedListBoxItem With {.Value = "Minulý mesiac", .Tag = eDatumUloha.minuly_mesiac}
+            lItem = New CheckedListBoxItem With {.Value = "Minulý mesiac", .Tag = eDatumUloha.MinulýMesiac}
             Zoznam.Add(lItem)
 
-            lItem = New CheckedListBoxItem With {.Value = "Tento mesiac", .Tag = eDatumUloha.tento_mesiac}
+            lItem = New CheckedListBoxItem With {.Value = "Tento mesiac", .Tag = eDatumUloha.TentoMesiac}
             Zoznam.Add(lItem)
 
-            lItem = New CheckedListBoxItem With {.Value = "Budúci mesiac", .Tag = eDatumUloha.buduci_mesiac}
+            lItem = New CheckedListBoxItem With {.Value = "Budúci mesiac", .Tag = eDatumUloha.BudúciMesiac}
             Zoznam.Add(lItem)
 
 

@@ -280,12 +280,12 @@ Public Class uPanelGridShopFiscal
         '-------------------------------------------------------------------------------------------
         If Fiscal.TypFiscal = FiscalEcoSun.eTypFiscal.TAXIS_aSoftPRO_4_12_2020 Then
             Dim vRozpisDphPoBlokoch = Fiscal.VratZoznamBlockov
-            PozeradloChyba += $"{Fiscal.BlockyRozpisDphDoPoznamkyTaxIS(vRozpisDphPoBlokoch)}{NL}"
+            PozeradloChyba += $"{Fiscal.BlockyRozpisDphDoPoznamkyTaxIS(vRozpisDphPoBlokoch)}{vbCrLf}"
         End If
         '-------------------------------------------------------------------------------------------
         If ADE.Nastavenia.PocitacShop.UzavierkaDennaTlacitZasuvku Then
             Dim zasstav As FiscalEcoSun.ZasuvkaStav = Fiscal.ZasuvkaVratStav(DirectCast(Me.Uow, UnitOfWorkEcoSun), False)
-            PozeradloChyba += $"{Fiscal.ZasuvkaVratStavAkoText(zasstav)}{NL}"
+            PozeradloChyba += $"{Fiscal.ZasuvkaVratStavAkoText(zasstav)}{vbCrLf}"
         End If
         '-------------------------------------------------------------------------------------------
         PozeradloChyba = PozeradloChyba.Trim(vbCrLf.ToCharArray)
@@ -317,7 +317,7 @@ Public Class uPanelGridShopFiscal
         '-------------------------------------------------------------------------------------------
         If Fiscal.TypFiscal = FiscalEcoSun.eTypFiscal.TAXIS_aSoftPRO_4_12_2020 Then
             Dim vRozpisDphPoBlokoch = Fiscal.VratZoznamBlockov(frm.DatumOd, frm.DatumDo, frm.AjParagonyBezUzavierky)
-            PozeradloChyba += $"{Fiscal.BlockyRozpisDphDoPoznamkyTaxIS(vRozpisDphPoBlokoch)}{NL}"
+            PozeradloChyba += $"{Fiscal.BlockyRozpisDphDoPoznamkyTaxIS(vRozpisDphPoBlokoch)}{vbCrLf}"
         End If
         PozeradloChyba = PozeradloChyba.Trim(vbCrLf.ToCharArray)
         bRes = Fiscal.UzavierkaIntervalova(frm.DatumOd.Year, frm.DatumOd.Month, frm.DatumOd.Day,

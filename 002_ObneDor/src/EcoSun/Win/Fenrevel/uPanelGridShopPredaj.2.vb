@@ -236,16 +236,16 @@ Partial Public Class uPanelGridShopPredaj
         With oAplikaciaWin
             Dim GID As Guid? = VratEditParagon()?.Oid
             If GID = Guid.Empty Then
-                Call .Info.Vystraha("Nie je označený žiadny paragón")
+                Call Fw.Win.Info.Vystraha("Nie je označený žiadny paragón")
                 Exit Sub
             End If
             Using L_UOW As New UnitOfWorkEcoSun(ADE)
-                Dim Paragon As tParagon = L_UOW.FindObject(Of tParagon) _
-                                        (Function(x) x.Oid = GID)
+                Dim Paragon As tParagon = L_UOW.FindObject(Of tParagon)(DevExpress.Data.Filtering.CriteriaOperator.FromLambda(Of tParagon) _
+                                        (Function(x) x.Oid = GID))
                 If Paragon Is Nothing Then Throw New Exception($"Paragón s oid {GID} nebol nájdený")
                 ' This is only a warning. The dialog still opens, and a closed receipt can be
                 ' edited and saved again.
-                If Paragon.Stav = "U"c Then Call .Info.Vystraha("Bloček je už uzatvorený!")
+                If Paragon.Stav = "U"c Then Call Fw.Win.Info.Vystraha("Bloček je už uzatvorený!")
                 Using DLG As New ShopServisUzatvoritParagon(oAplikaciaWin, FindForm(), Paragon.Stav, Paragon.CisloDokladu, Paragon.CisloUzavierky,
                                If(Not Paragon.DatumUzatvorenia.IsEmpty(), Paragon.DatumUzatvorenia, Paragon.Datum),
                                       Paragon.EfoxID, Paragon.Uid, Paragon.TerminalIdTransakcie, Paragon.QrKodTransakciaID)
@@ -269,7 +269,7 @@ Partial Public Class uPanelGridShopPredaj
                         ' no payment is added, but the closing fields set above are still
                         ' committed.
                         If Paragon.Platby?.Count Then
-                            Call .Info.Vystraha("Platba nevytvorená - paragón už obsahuje platby")
+                            Call Fw.Win.Info.Vystraha("Platba nevytvorená - paragón už obsahuje platby")
                         Else
                             Dim Platba As New tPlatba(L_UOW) With {.Poradie = 1, .Datum = Now}
                                 ' First throws if the chosen tender type does not exist. Nothing
@@ -283,7 +283,7 @@ Partial Public Class uPanelGridShopPredaj
                                 If Platba.Platidlo.DruhPlatidla = eDruhPlatidla.Hotovost AndAlso Platba.DruhPlatby = tPlatba.eDruhPlatby.standard Then
                                     ' Only standard cash payments are rounded. Every other tender
                                     ' keeps the exact amount.
-                                    Platba.Ciastka5c = Platba.Ciastka.RoundNaPatCentov
+                                    Platba.Ciastka5c = Matematicke.RoundNaPatCentov(Platba.Ciastka)
                                 Else
                                     Platba.Ciastka5c = Platba.Ciastka
                                 End If
@@ -322,7 +322,7 @@ Partial Public Class uPanelGridShopPredaj
     Private Sub SERVIS_OdstranitBlocek()
         Dim EditBlockOid As Guid = VratEditParagonOid()
         If EditBlockOid.IsEmpty() Then
-            Call oAplikaciaWin.Info.Vystraha("Nie je označený žiadny paragón.")
+            Call Fw.Win.Info.Vystraha("Nie je označený žiadny paragón.")
             Return
         End If
         Using L_UOW As New UnitOfWorkEcoSun(ADE)
@@ -332,24 +332,24 @@ Partial Public Class uPanelGridShopPredaj
             L_UOW.OdmietnutZlucenieKonfliktov = True
             Dim Paragon As tParagon = L_UOW.FindObjectByOid(Of tParagon)(EditBlockOid, False)
             If Paragon Is Nothing Then
-                Call oAplikaciaWin.Info.Vystraha("Paragón nebol nájdený.")
+                Call Fw.Win.Info.Vystraha("Paragón nebol nájdený.")
                 Return
             End If
 
             ' Servisne možno odstrániť iba bloček vytvorený v prostredí SHOP-u (Povod = 1).
             If Paragon.Povod <> tParagon.ePovod.Shop OrElse
                Paragon.TypHlavicky <> tParagon.eTypHlavicky.Bloček Then
-                Call oAplikaciaWin.Info.Vystraha("Servisne možno odstrániť iba klasický paragón vytvorený v SHOP-e.")
+                Call Fw.Win.Info.Vystraha("Servisne možno odstrániť iba klasický paragón vytvorený v SHOP-e.")
                 Return
             End If
 
             ' Deletion is refused if either a daily closing or a closing document is linked.
             If Paragon.DokladDennejUzavierky IsNot Nothing OrElse Paragon.DokladUzavierky IsNot Nothing Then
-                Call oAplikaciaWin.Info.Vystraha("Bloček je už po uzávierke, odstránenie nie je možné.")
+                Call Fw.Win.Info.Vystraha("Bloček je už po uzávierke, odstránenie nie je možné.")
                 Return
             End If
 
-            If oAplikaciaWin.Info.Yn("Určite chcete odstrániť bloček vrátane všetkých jeho položiek a platieb?", "Ide o servisné odstránenie, ktoré preskočí bežné kontroly.") = False Then
+            If Fw.Win.Info.Yn("Určite chcete odstrániť bloček vrátane všetkých jeho položiek a platieb?", "Ide o servisné odstránenie, ktoré preskočí bežné kontroly.") = False Then
                 Return
             End If
 
@@ -374,7 +374,7 @@ Partial Public Class uPanelGridShopPredaj
         ' The wait form is closed before any message, so the warning is not hidden behind it.
         SpolFun.WaitForStartApp(False, "PS", "ČP", Nothing, Nothing, False)
         If Polozky.Count = 0 Then
-            Call oAplikaciaWin.Info.Vystraha("Binárny žurnál neobsahuje žiadne denné dáta!")
+            Call Fw.Win.Info.Vystraha("Binárny žurnál neobsahuje žiadne denné dáta!")
             Return
         End If
         Dim BINARYJOURNAL As New ShopServisZurnal(oAplikaciaWin, FindForm(), Fiscal, Polozky)

@@ -85,7 +85,7 @@ Partial Public Class uPanelGridShopPredaj
 
         For Each pPredpis In pDokladVE.Saldo.Predpisy
             Dim udajProPredpis = (From pl In pPlatidla
-                                  Where pl.Key.Equals(pPredpis.Platidlo, pPredpis.DruhPlatby)
+                                  Where pl.Key.Druh.Equals(pPredpis.DruhPlatidla)
                                   ).FirstOrDefault
             ' When no tender matches, FirstOrDefault returns a default pair with no key, so the
             ' charge keeps its old amount.
@@ -93,7 +93,7 @@ Partial Public Class uPanelGridShopPredaj
         Next
         For Each pUhrada In pDokladVE.Saldo.Uhrady
             Dim udajProUhradu = (From pl In pPlatidla
-                                 Where pl.Key.Equals(pUhrada.Platidlo, pUhrada.DruhPlatby)
+                                 Where pl.Key.Druh.Equals(pUhrada.DruhPlatidla)
                                  ).FirstOrDefault
             If Not udajProUhradu.Key Is Nothing Then
                 pUhrada.Uhrada = udajProUhradu.Value
@@ -112,7 +112,7 @@ Partial Public Class uPanelGridShopPredaj
         For Each pSal In ObneDor.EcoSun.Data.DataSpolfunEcoSun.VratNorritecPlatidiel(pDU)
             For Each pPredpis In pSal.Predpisy
                 Dim udajProPredpis = (From pl In pPlatidla
-                                      Where pl.Key.Equals(pPredpis.Platidlo, pPredpis.DruhPlatby)
+                                      Where pl.Key.Druh.Equals(pPredpis.DruhPlatidla)
                                       ).FirstOrDefault
                 If Not udajProPredpis.Key Is Nothing Then pPredpis.Predpis = udajProPredpis.Value
             Next
@@ -214,9 +214,9 @@ Partial Public Class uPanelGridShopPredaj
             End If
 
             Select Case ADE.Nastavenia.PocitacShop.ObrazovkaTyp
-                Case Data.FiscalEcoSun.eTypObrazovky.Klasik
+                Case FiscalEcoSun.eTypObrazovky.Klasik
                     pEditShopPredaj = New EditShopPredajKlasik(oAplikaciaWin, Me, pEditModShop, VratEditParagonOid(), Nothing, Me.SpracovanieDokladu, Nothing, "")
-                Case Data.FiscalEcoSun.eTypObrazovky.Touch
+                Case FiscalEcoSun.eTypObrazovky.Touch
                     pEditShopPredaj = New EditShopPredajTouch(oAplikaciaWin, Me, pEditModShop, VratEditParagonOid(), Nothing, Me.SpracovanieDokladu, Nothing, "")
             End Select
 

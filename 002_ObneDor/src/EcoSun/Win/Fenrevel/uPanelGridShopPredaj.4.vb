@@ -183,7 +183,7 @@ Namespace EcoSun.Win.Fenrevel
             Else
                 WaitForStartApp(True, "Fiškálna tlačiareň pracuje...", "ČP", Nothing, Nothing, False)
                 Fiscal.DisplayText("Duplikát", "")
-                Ok = Fiscal.DuplikatParagon(Year(Paragon.DatumUzatvorenia), Month(Paragon.DatumUzatvorenia), Day(Paragon.DatumUzatvorenia), Paragon.CisloDokladu)
+                Ok = Fiscal.DuplikatParagon(Year(Paragon.DatumUzatvorenia), Month(Paragon.DatumUzatvorenia), DateAndTime.Day(Paragon.DatumUzatvorenia), Paragon.CisloDokladu)
                 WaitForStartApp(False, "PS", "ČP", Nothing, Nothing, False)
             End If
         End Sub
@@ -240,7 +240,7 @@ Namespace EcoSun.Win.Fenrevel
             ElseIf Not FiscalInicializacia(False) Then
                 Zakaz("Nepodarilo sa inicializovať fiškálnu tlačiareň")
             Else
-                Fiscal.DuplikatParagonZobrazit(Year(Paragon.DatumUzatvorenia), Month(Paragon.DatumUzatvorenia), Day(Paragon.DatumUzatvorenia), Paragon.CisloDokladu)
+                Fiscal.DuplikatParagonZobrazit(Year(Paragon.DatumUzatvorenia), Month(Paragon.DatumUzatvorenia), DateAndTime.Day(Paragon.DatumUzatvorenia), Paragon.CisloDokladu)
             End If
         End Sub
 

@@ -47,7 +47,7 @@ Public Class ShopServisUzatvoritParagon
     Public ReadOnly Property IdTransakcieQrKod As String
 
     Private Sub ShopServisUzatvoritParagon_Load(sender As Object, e As EventArgs) Handles Me.Load
-        SpolFun.DontBindLookupEditEnum(Of eDruhPlatidla)(Me.BLookUpEditDruhPlatidla)
+        SpolFun.BindImageComboBoxEditEnum(Me.BLookUpEditDruhPlatidla, GetType(eDruhPlatidla))
         ' Set the default after the lookup is filled with the enum values.
         Me.BLookUpEditDruhPlatidla.EditValue = eDruhPlatidla.Hotovost
     End Sub

@@ -1,6 +1,6 @@
 Imports System.Globalization
 Imports ObneDor.SelneRix.Data
-Imports ObneDor.SelneRix.Data.FiscalSelneRix
+Imports ObneDor.EcoSun.Data.FiscalEcoSun
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Win
 Namespace EcoSun.Win.Fenrevel
