@@ -220,11 +220,11 @@ Partial Public Class uPanelGridShopPredaj
             End Select
             ' Terminal actions appear only when a payment terminal type is configured. The
             ' duplicate menu below appears only for the eshop terminal type.
-            BarButtonItemPlatobnyTerminalMedzisucet.Visibility = If(ADE.Nastavenia.PocitacShop.TerminalTyp <> eTypTerminal.ziadny, DevExpress.XtraBars.BarItemVisibility.Always, DevExpress.XtraBars.BarItemVisibility.Never)
-            BarButtonItemZakaznickaKartaPriradit.Visibility = If(ADE.Nastavenia.GlobalShop.ZlavaZakaznickeKartyTyp <> tNastaveniaShopGlobal.eZakaznickeKartyTyp.Ziadne, DevExpress.XtraBars.BarItemVisibility.Always, DevExpress.XtraBars.BarItemVisibility.Never)
+            BarButtonItemPlatobnyTerminalMedzisucet.Visibility = If(ADE.Nastavenia.PocitacShop.TerminalTyp <> eTypTerminal.Nedefinovany, DevExpress.XtraBars.BarItemVisibility.Always, DevExpress.XtraBars.BarItemVisibility.Never)
+            BarButtonItemZakaznickaKartaPriradit.Visibility = If(ADE.Nastavenia.GlobalShop.ZlavaZakaznickeKartyTyp <> tNastaveniaShopGlobal.eZakaznickeKartyTyp.Vypnute, DevExpress.XtraBars.BarItemVisibility.Always, DevExpress.XtraBars.BarItemVisibility.Never)
             BarButtonItemTlacVydajkaTormero.Visibility = If(ADE.SpolocneAppDataEcoSun.Tormero, DevExpress.XtraBars.BarItemVisibility.Always, DevExpress.XtraBars.BarItemVisibility.Never)
-            BarHeaderItemTerminalOps.Visibility = If(ADE.Nastavenia.PocitacShop.TerminalTyp = eTypTerminal.ziadny, DevExpress.XtraBars.BarItemVisibility.Never, DevExpress.XtraBars.BarItemVisibility.Always)
-            BarButtonItemTerminalDodatocneUzatvorenie.Visibility = If(ADE.Nastavenia.PocitacShop.TerminalTyp = eTypTerminal.ziadny, DevExpress.XtraBars.BarItemVisibility.Never, DevExpress.XtraBars.BarItemVisibility.Always)
+            BarHeaderItemTerminalOps.Visibility = If(ADE.Nastavenia.PocitacShop.TerminalTyp = eTypTerminal.Nedefinovany, DevExpress.XtraBars.BarItemVisibility.Never, DevExpress.XtraBars.BarItemVisibility.Always)
+            BarButtonItemTerminalDodatocneUzatvorenie.Visibility = If(ADE.Nastavenia.PocitacShop.TerminalTyp = eTypTerminal.Nedefinovany, DevExpress.XtraBars.BarItemVisibility.Never, DevExpress.XtraBars.BarItemVisibility.Always)
             BarSubItemDuplikatTerminal.Visibility = If(ADE.Nastavenia.PocitacShop.TerminalTyp <> eTypTerminal.eshop, DevExpress.XtraBars.BarItemVisibility.Never, DevExpress.XtraBars.BarItemVisibility.Always)
         End With
         AddHandler BarEditItemBlockyStavFilter.EditValueChanged, AddressOf BarEditItemBlockyStavFilter_EditValueChanged
@@ -276,11 +276,11 @@ Partial Public Class uPanelGridShopPredaj
                                 ' is committed then, because the unit of work is disposed without
                                 ' CommitChanges.
                                 Platba.Platidlo = L_UOW.Query(Of tDruhPlatidla).First(Function(x) x.DruhPlatidla = DLG.DruhPlatidla)
-                                Platba.DruhPlatby = tPlatba.eDruhPlatby.standard
+                                Platba.DruhPlatby = tPlatba.eDruhPlatby.Normalna
                                 Platba.Ciastka = Paragon.Celkom
 
                                 'Zaokruhlenie
-                                If Platba.Platidlo.DruhPlatidla = eDruhPlatidla.Hotovost AndAlso Platba.DruhPlatby = tPlatba.eDruhPlatby.standard Then
+                                If Platba.Platidlo.DruhPlatidla = eDruhPlatidla.Hotovost AndAlso Platba.DruhPlatby = tPlatba.eDruhPlatby.Normalna Then
                                     ' Only standard cash payments are rounded. Every other tender
                                     ' keeps the exact amount.
                                     Platba.Ciastka5c = Matematicke.RoundNaPatCentov(Platba.Ciastka)
@@ -296,7 +296,7 @@ Partial Public Class uPanelGridShopPredaj
                                 If Platba.Ciastka <> Platba.Ciastka5c Then
                                         Dim Vyrovnanie1 As New tPlatba(L_UOW) With {.Poradie = 2, .Datum = Now}
                                         Vyrovnanie1.Platidlo = Fiscal.VratPlatidloCentoveVyrovnanie(L_UOW)
-                                        Vyrovnanie1.DruhPlatby = tPlatba.eDruhPlatby.standard
+                                        Vyrovnanie1.DruhPlatby = tPlatba.eDruhPlatby.Normalna
                                         ' Rounding difference as its own payment. Example: if a
                                         ' total of 10.02 rounds to 10.00, this entry is -0.02.
                                         Vyrovnanie1.Ciastka = Platba.Ciastka5c - Platba.Ciastka
@@ -338,7 +338,7 @@ Partial Public Class uPanelGridShopPredaj
 
             ' Servisne možno odstrániť iba bloček vytvorený v prostredí SHOP-u (Povod = 1).
             If Paragon.Povod <> tParagon.ePovod.Shop OrElse
-               Paragon.TypHlavicky <> tParagon.eTypHlavicky.Bloček Then
+               Paragon.TypHlavicky <> tParagon.eTypHlavicky.Normalna Then
                 Call Fw.Win.Info.Vystraha("Servisne možno odstrániť iba klasický paragón vytvorený v SHOP-e.")
                 Return
             End If
