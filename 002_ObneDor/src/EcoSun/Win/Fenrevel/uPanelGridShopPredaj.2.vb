@@ -339,7 +339,7 @@ Partial Public Class uPanelGridShopPredaj
             ' Servisne možno odstrániť iba bloček vytvorený v prostredí SHOP-u (Povod = 1).
             If Paragon.Povod <> tParagon.ePovod.Shop OrElse
                Paragon.TypHlavicky <> tParagon.eTypHlavicky.Normalna Then
-                Call oAplikaciaWin.Info.Vystraha("Servisne možno odstrániť iba klasický paragón vytvorený v SHOP-e.")
+                Call Fw.Win.Info.Vystraha("Servisne možno odstrániť iba klasický paragón vytvorený v SHOP-e.")
                 Return
             End If
 
