@@ -1168,6 +1168,13 @@ Public Enum eTypPreVykazSD
     Cigarety = 4
     <System.ComponentModel.Description("Cigary, Cigarky, Tabak")>
     CigaryCigarkyTabak = 5
+    ' s17g002pb: the other version's tobacco statement kinds of one customer (002 SelneRix TlacakKarta.3: piece weight, cigarillos,
+    ' cigarillos in child-proof packs, the VKD statement, cigarettes counted in cartons of the card's one unit)
+    <System.ComponentModel.Browsable(False)> tpVsdSlovenskeSynove_hmotnostNaKs = 6
+    <System.ComponentModel.Browsable(False)> tpVsdSlovenskeSynove_cigarillos = 7
+    <System.ComponentModel.Browsable(False)> tpVsdSlovenskeSynove_cigarillosVChildproofBaleni = 8
+    <System.ComponentModel.Browsable(False)> tpVkdSlovenskeSynove = 9
+    <System.ComponentModel.Browsable(False)> tpVsdSlovenskeSynove_vytazTabakCigarety = 10
 End Enum
 
 Public Enum eTypPreDSN
@@ -1220,6 +1227,8 @@ Public Enum eTypKarty
     <System.ComponentModel.Browsable(False)> Finalny_produkt = 175
     ' s15g002p: the other data version's unclassified card kind 002's ImportIneCsvShellFakturaDosla gives new cards
     <System.ComponentModel.Browsable(False)> Nezaradene = 176
+    ' s17g002pb: the other data version's evidenced stock card, costed at purchase cost under Abse (002 TlacakRekapitulacia margin)
+    <System.ComponentModel.Browsable(False)> ZasobaEvidovana = 177
 End Enum
 
 Public Enum eTypMJ

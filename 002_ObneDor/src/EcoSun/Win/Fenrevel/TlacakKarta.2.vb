@@ -102,7 +102,7 @@ Partial Public Class TlacakKarta
                     If DajNetlacitKartySNulovymStavom() Then listTlacakKartaPohybyObdobie = listTlacakKartaPohybyObdobie.Where(Function(k As tTlacakKartaPohybyObdobie) (k.VkladPrichod <> 0.00 OrElse k.VkladVydaj <> 0.00)).ToList
                     ' Lists the codes in Item2 without checking the all-warehouses flag Item1,
                     ' unlike the overview below.
-                    parentTlacakParam.objtParametreReport.FilterGridPopis = Join(zvoleneSklady.Item2.Select(Function(s As tSklad) s.Kod).ToArray, ", ")
+                    parentTlacakParam.objtParametreReport.FilterGridPopis = Join(zvoleneSklady.Item2.Select(Function(s As tSklad) s.Cislo).ToArray, ", ")
                     xpCollectionDisplay.AddRange(listTlacakKartaPohybyObdobie)
                 End If
 
@@ -156,7 +156,7 @@ Partial Public Class TlacakKarta
                     ' Volume counts only rows whose Vkladka is alkohol.
                     Dim objemPrepocet As String = String.Format("Objem:  {0}", listTlacakKartaPohybyObdobie.Where(Function(p As tTlacakKartaPohybyObdobie) p.Vkladka = Tlacak.eVkladka.alkohol).Select(Function(p As tTlacakKartaPohybyObdobie) p.MnozstvoPrepoctoveAlkohol).Sum())
                     parentTlacakParam.objtParametreReport.Filter2 = String.Format("{0},   {1},   {2}", obdobieRozsah, hmotnostPrepocet, objemPrepocet)
-                    parentTlacakParam.objtParametreReport.FilterGridPopis = String.Format("Sklady:  {0}", If(zvoleneSklady.Item1, "Všetky", Join(zvoleneSklady.Item2.Select(Function(s As tSklad) s.Kod).ToArray, ", ")))
+                    parentTlacakParam.objtParametreReport.FilterGridPopis = String.Format("Sklady:  {0}", If(zvoleneSklady.Item1, "Všetky", Join(zvoleneSklady.Item2.Select(Function(s As tSklad) s.Cislo).ToArray, ", ")))
                     xpCollectionDisplay.AddRange(listTlacakKartaPohybyObdobie)
                 End If
 
@@ -177,7 +177,7 @@ Partial Public Class TlacakKarta
                     ' order.
                     Dim zvoleneTypyObratov = DajZvoleneTypyVE().Concat(DajZvoleneTypyVI().Concat(DajZvoleneTypyPE()).Concat(DajZvoleneTypyPI()))
                     parentTlacakParam.objtParametreReport.Filter1 = Join(zvoleneTypyObratov.ToArray, ", ")
-                    parentTlacakParam.objtParametreReport.Filter2 = Join(zvoleneSklady.Item2.Select(Function(s As tSklad) s.Kod).ToArray, ", ")
+                    parentTlacakParam.objtParametreReport.Filter2 = Join(zvoleneSklady.Item2.Select(Function(s As tSklad) s.Cislo).ToArray, ", ")
                     ' Lists the chosen groups even when the group layout item is hidden and no
                     ' group filter was applied.
                     parentTlacakParam.objtParametreReport.FilterGrid = Join(zvoleneTovaroveSkupiny, ", ")
@@ -218,14 +218,14 @@ Partial Public Class TlacakKarta
                     'vyber zvoleneho skladu vo tlacivach
                     Dim listOid As IEnumerable(Of Guid) = zvoleneSklady.Item2.Select(Function(s As tSklad) s.Oid)
                     criteriaSumar = DoplnCriteria(criteriaSumar, DevExpress.Data.Filtering.CriteriaOperator.FromLambda(Of tPolFS)(Function(f As tPolFS) listOid.Contains(f.SkladKarta.Sklad.Oid)))
-                    stringSklady = String.Format("Sklady: {0}", Join(zvoleneSklady.Item2.Select(Function(s As tSklad) s.Kod).ToArray, ", "))
+                    stringSklady = String.Format("Sklady: {0}", Join(zvoleneSklady.Item2.Select(Function(s As tSklad) s.Cislo).ToArray, ", "))
                 End If
                 If jeTlacZaznamuOPrijmeAVydajiBRILETOR = True Then
                     ' Choices other than receipt or issue add no movement-type criteria.
                     Select Case DajZvolenyTypZaznamuOPrijmeAVydaji()
-                        Case eTypZaznamuOPrijmeAVydaji.Prijem, eTypZaznamuOPrijmeAVydaji.PrijemSumarne
+                        Case eTypZaznamuOPrijmeAVydaji.PE_pol, eTypZaznamuOPrijmeAVydaji.PE_datum
                             criteriaSumar = DoplnCriteria(criteriaSumar, DevExpress.Data.Filtering.CriteriaOperator.FromLambda(Of tPolFS)(Function(f As tPolFS) CType(f.DokladFS.Tpoh, Integer) = 100))
-                        Case eTypZaznamuOPrijmeAVydaji.Vydaj, eTypZaznamuOPrijmeAVydaji.VydajSumarne
+                        Case eTypZaznamuOPrijmeAVydaji.VE_pol, eTypZaznamuOPrijmeAVydaji.VE_datum
                             criteriaSumar = DoplnCriteria(criteriaSumar, DevExpress.Data.Filtering.CriteriaOperator.FromLambda(Of tPolFS)(Function(f As tPolFS) CType(f.DokladFS.Tpoh, Integer) = 200))
                     End Select
                     If Uow.AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Stepanow = False Then criteriaSumar = DoplnCriteria(criteriaSumar, DevExpress.Data.Filtering.CriteriaOperator.FromLambda(Of tPolFS)(Function(f As tPolFS) f.SkladKarta.Typ = tKarta.eTypKarty.VyrobokPotravinaPohladavka))

@@ -91,7 +91,7 @@ Partial Public Class TlacakNepohyblivaZasoba : Inherits ObneDor.EcoSun.Win.Tlaca
 
         ' A custom report entry is added only while inserting and only when no date rule is
         ' broken; a broken rule shows no message here.
-        If oTlacakTree.TypStav = eTypStav.Vkladanie AndAlso zoznamPorusenychPravidiel Is Nothing Then
+        If oTlacakTree.TypStav = eTypStav.Vlastny AndAlso zoznamPorusenychPravidiel Is Nothing Then
             MyBase.PridajVlastne(oTlacakTree, "RPT_NepohybliveZasoby")
         End If
     End Sub

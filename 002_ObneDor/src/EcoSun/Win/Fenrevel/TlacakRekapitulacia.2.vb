@@ -104,8 +104,8 @@ Partial Public Class TlacakRekapitulacia
     Public Function DajTypyDokladovVEVI() As DevExpress.XtraEditors.Controls.CheckedListBoxItem()
         ' Only document types whose movement is issue or receipt are offered, ordered by code.
         Dim typyDokladov = (From dokladTyp As EcoSun.Data.tDokladTyp In New XPQuery(Of EcoSun.Data.tDokladTyp)(Uow)
-                            Where dokladTyp.TypPohybu.Tpoh = EcoSun.Data.tTypPohybu.eTypPohybu.Vydaj OrElse
-                                dokladTyp.TypPohybu.Tpoh = EcoSun.Data.tTypPohybu.eTypPohybu.Prijem
+                            Where dokladTyp.TypPohybu.Tpoh = eTypVydajaInt.Vydaj OrElse
+                                dokladTyp.TypPohybu.Tpoh = eTypVydajaInt.Prijem
                             Order By dokladTyp.Kod).ToArray.Select(
                                 Function(dokladTyp) New DevExpress.XtraEditors.Controls.CheckedListBoxItem(dokladTyp.Oid, String.Format("{0} {1}", dokladTyp.Kod, dokladTyp.Nazov))
                             ).ToArray()

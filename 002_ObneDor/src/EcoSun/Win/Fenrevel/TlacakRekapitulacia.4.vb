@@ -76,7 +76,7 @@ Partial Public Class TlacakRekapitulacia
         Using view As New XPView(CType(Uow, Session), GetType(tPolFS))
             view.Criteria = SpojCriteriaMarza(
                 DajCriteriaMarza("SkladKarta."),
-                CriteriaOperator.Parse("[SkladKarta] Is Not Null And [DokladFS.Tpoh] = ? And [DokladFS.DL] And Not [DokladFS.FA] And [DokladFS.Typ.Kod] = ? And [DokladFS.ObdobieMesiac] >= 1 And [DokladFS.ObdobieMesiac] <= ?", eTpoh.ObstaranieTovaru, "204-00", obdobie))
+                CriteriaOperator.Parse("[SkladKarta] Is Not Null And [DokladFS.Tpoh] = ? And [DokladFS.DL] And Not [DokladFS.FA] And [DokladFS.Typ.Kod] = ? And [DokladFS.ObdobieMesiac] >= 1 And [DokladFS.ObdobieMesiac] <= ?", eTpoh.VE, "204-00", obdobie))
 
             PridajSkupinovePoliaMarza(view, "SkladKarta.", poSkladoch)
             view.Properties.AddRange(
@@ -143,7 +143,7 @@ Partial Public Class TlacakRekapitulacia
         Using view As New XPView(CType(Uow, Session), GetType(tPolFS))
             view.Criteria = SpojCriteriaMarza(
                 DajCriteriaMarza("SkladKarta."),
-                CriteriaOperator.Parse("[SkladKarta] Is Not Null And [DokladFS.Datum] >= ? And [DokladFS.Datum] < ? And ([DokladFS.DL] Or [DokladFS.FA]) And [DokladFS.Tpoh] = ?", datumOd.Date, datumDo.Date.AddDays(1), eTpoh.ObstaranieTovaru))
+                CriteriaOperator.Parse("[SkladKarta] Is Not Null And [DokladFS.Datum] >= ? And [DokladFS.Datum] < ? And ([DokladFS.DL] Or [DokladFS.FA]) And [DokladFS.Tpoh] = ?", datumOd.Date, datumDo.Date.AddDays(1), eTpoh.VE))
 
             PridajSkupinovePoliaMarza(view, "SkladKarta.", poSkladoch)
 

@@ -279,10 +279,10 @@ Partial Public Class TlacakRekapitulacia
 
                 'ak je vyber akcie standardny podklad zakazka a poziadavkanakup pocita sa aj tovar skladom
                 'ak sa zadal jednotlivy typ potom aj tato podmienka nad tmatym typom
-                queryKartaStav = queryKartaStav.Where(Function(x) x.Typ = eTypKarty.Rozpracovany OrElse x.Typ = eTypKarty.Zakazka OrElse x.Typ = eTypKarty.PoziadavkaNaNakup OrElse x.Typ = eTypKarty.TovarSklad)
+                queryKartaStav = queryKartaStav.Where(Function(x) x.Typ = eTypKarty.Tovar OrElse x.Typ = eTypKarty.Materiál OrElse x.Typ = eTypKarty.Výrobok OrElse x.Typ = eTypKarty.Obal)
             Else
                 ' Any index other than 0 keeps only reservations.
-                queryKartaStav = queryKartaStav.Where(Function(x) x.Typ = eTypKarty.Rezervacia)
+                queryKartaStav = queryKartaStav.Where(Function(x) x.Typ = eTypKarty.Komis)
             End If
         Else
             ' If nothing is checked, the query is left unfiltered and all card types pass.

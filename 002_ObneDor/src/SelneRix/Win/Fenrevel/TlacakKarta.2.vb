@@ -79,25 +79,25 @@ Partial Public Class TlacakKarta
         ' Only document types whose movement type Tpoh equals the VE value are offered. The items
         ' carry Kod, not Oid, so the selection is a list of codes. The VI, PE and PI variants
         ' differ only in the enum value.
-        Dim qT = (From t As tDokladTyp In New XPQuery(Of tDokladTyp)(Uow) Where t.TypPohybu.Tpoh = CInt(TlacakPohybySkladKarta.TypProvizie.VE) Order By t.Kod)
+        Dim qT = (From t As tDokladTyp In New XPQuery(Of tDokladTyp)(Uow) Where t.TypPohybu.Tpoh = CInt(TlacakPohybySkladKarta.eTypPohybuPolozky.VE) Order By t.Kod)
         SpolFun.BindCheckedComboBox(BCheckedComboBoxEditTypyVE, qT, "Kod", "Kod", "Kod", Nothing)
     End Sub
 
     Private Sub ZapniViditelnostTypyVI()
         Call {layTypyVI}.SetVisibility(True, True)
-        Dim qT = (From t As tDokladTyp In New XPQuery(Of tDokladTyp)(Uow) Where t.TypPohybu.Tpoh = CInt(TlacakPohybySkladKarta.TypProvizie.VI) Order By t.Kod)
+        Dim qT = (From t As tDokladTyp In New XPQuery(Of tDokladTyp)(Uow) Where t.TypPohybu.Tpoh = CInt(TlacakPohybySkladKarta.eTypPohybuPolozky.VI) Order By t.Kod)
         SpolFun.BindCheckedComboBox(BCheckedComboBoxEditTypyVI, qT, "Kod", "Kod", "Kod", Nothing)
     End Sub
 
     Private Sub ZapniViditelnostTypyPE()
         Call {layTypyPE}.SetVisibility(True, True)
-        Dim qT = (From t As tDokladTyp In New XPQuery(Of tDokladTyp)(Uow) Where t.TypPohybu.Tpoh = CInt(TlacakPohybySkladKarta.TypProvizie.PE) Order By t.Kod)
+        Dim qT = (From t As tDokladTyp In New XPQuery(Of tDokladTyp)(Uow) Where t.TypPohybu.Tpoh = CInt(TlacakPohybySkladKarta.eTypPohybuPolozky.PE) Order By t.Kod)
         SpolFun.BindCheckedComboBox(BCheckedComboBoxEditTypyPE, qT, "Kod", "Kod", "Kod", Nothing)
     End Sub
 
     Private Sub ZapniViditelnostTypyPI()
         Call {layTypyPI}.SetVisibility(True, True)
-        Dim qT = (From t As tDokladTyp In New XPQuery(Of tDokladTyp)(Uow) Where t.TypPohybu.Tpoh = CInt(TlacakPohybySkladKarta.TypProvizie.PI) Order By t.Kod)
+        Dim qT = (From t As tDokladTyp In New XPQuery(Of tDokladTyp)(Uow) Where t.TypPohybu.Tpoh = CInt(TlacakPohybySkladKarta.eTypPohybuPolozky.PI) Order By t.Kod)
         SpolFun.BindCheckedComboBox(BCheckedComboBoxEditTypyPI, qT, "Kod", "Kod", "Kod", Nothing)
     End Sub
 
@@ -200,7 +200,7 @@ Partial Public Class TlacakKarta
 
         ' Only main nodes register custom parameters. Other node states, and an index matching no
         ' branch, add nothing.
-        If oTlacakTree.TypStav = eTypStav.Hlavny Then
+        If oTlacakTree.TypStav = eTypStav.Vlastny Then
             Dim index = oTlacakTree.ParentIndex
 
             If index = 370 OrElse index = 400 Then

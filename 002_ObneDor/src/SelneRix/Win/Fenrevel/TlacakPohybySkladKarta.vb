@@ -80,7 +80,7 @@ Public Class TlacakPohybySkladKarta : Inherits TlacakSelneRix
     End Function
 
     Public Overrides Sub ChcemPridatVlastne()
-        If oTlacakTree.TypStav = eTypStav.Vystavba Then
+        If oTlacakTree.TypStav = eTypStav.Vlastny Then
             Select Case oTlacakTree.ParentIndex
                 Case ePakety.PohybyNaSkladoveKarte
                     MyBase.PridajVlastne(oTlacakTree, "RPT_FENREVEL_PohybySkladovejKarty")

@@ -89,7 +89,7 @@ Partial Public Class TlacakRekapitulacia
         For Each item In rekapitHlavicka.rekapitulaciaPohyb
             ' Only movements of type _01100 go into the PE summary. Their TypVydaja is stored as
             ' the summary's TypPrijmu.
-            If item.TypVydaja = eTpoh._01100 Then
+            If item.TypVydaja = eTpoh.PE Then
 
                 If BCheckEditSumarizovatPoTypoch.Checked Then
                     criteriaUpdateKod = CriteriaOperator.Parse("TypPrijmu = ? And TypPohybuKod = ?", item.TypVydaja, item.TypPohybuKod)
@@ -141,7 +141,7 @@ Partial Public Class TlacakRekapitulacia
 
         For Each item In rekapitHlavicka.rekapitulaciaPohyb
             ' Only movements of type _01500 go into the PI summary.
-            If item.TypVydaja = eTpoh._01500 Then
+            If item.TypVydaja = eTpoh.PI Then
 
                 If BCheckEditSumarizovatPoTypoch.Checked Then
                     criteriaUpdateKod = CriteriaOperator.Parse("TypPrijmu = ? And TypPohybuKod = ?", item.TypVydaja, item.TypPohybuKod)
@@ -180,7 +180,7 @@ Partial Public Class TlacakRekapitulacia
 
         For Each item In rekapitHlavicka.rekapitulaciaDokladPE
             ' Only documents with receipt type _01100 are summed into PE.
-            If item.TypPrijmu = eTpoh._01100 Then
+            If item.TypPrijmu = eTpoh.PE Then
 
                 If BCheckEditSumarizovatPoTypoch.Checked Then
                     criteriaUpdateKod = CriteriaOperator.Parse("TypPrijmu = ? And TypPohybuKod = ?", item.TypPrijmu, item.TypPohybuKod)
@@ -218,7 +218,7 @@ Partial Public Class TlacakRekapitulacia
 
         For Each item In rekapitHlavicka.rekapitulaciaDokladPI
             ' Only documents with receipt type _01500 are summed into PI.
-            If item.TypPrijmu = eTpoh._01500 Then
+            If item.TypPrijmu = eTpoh.PI Then
 
                 If BCheckEditSumarizovatPoTypoch.Checked Then
                     criteriaUpdateKod = CriteriaOperator.Parse("TypPrijmu = ? And TypPohybuKod = ?", item.TypPrijmu, item.TypPohybuKod)
