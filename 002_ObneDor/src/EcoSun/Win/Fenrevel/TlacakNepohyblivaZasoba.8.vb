@@ -137,9 +137,9 @@ Namespace EcoSun.Win.Fenrevel
 
 			' Only purchase (T100) and inventory (T150) movements count, and other types in grp
 			' are ignored. An empty grp gives 0. PohybVEvMJ stays at its default.
-			ret.PohybPEvMJ = grp.Where(Function(x) x.Tpoh = eTpoh.T100_PR_NAKUP).Sum(Function(x) x.SumPrijem)
-			ret.PohybPIvMJ = grp.Where(Function(x) x.Tpoh = eTpoh.T150_PO_INVENT).Sum(Function(x) x.SumVydaj)
-			ret.PohybVIvMJ = grp.Where(Function(x) x.Tpoh = eTpoh.T150_PO_INVENT).Sum(Function(x) x.SumPrijem)
+			ret.PohybPEvMJ = grp.Where(Function(x) x.Tpoh = eTpoh.PE).Sum(Function(x) x.SumPrijem)
+			ret.PohybPIvMJ = grp.Where(Function(x) x.Tpoh = eTpoh.PI).Sum(Function(x) x.SumVydaj)
+			ret.PohybVIvMJ = grp.Where(Function(x) x.Tpoh = eTpoh.PI).Sum(Function(x) x.SumPrijem)
 
 			Return ret
 		End Function

@@ -65,7 +65,7 @@ Namespace EcoSun.Win.Fenrevel
 
                     Info.Cakaj(True, "3/5. Vyberám položky podľa skladov")
 
-                    kolekciaPolFS = kolekciaPolFS.Where(Function(f) zvolenerSklady.Contains(f.Sklad.Oid)).ToList()
+                    kolekciaPolFS = kolekciaPolFS.Where(Function(f) zvolenerSklady.Contains(f.SkladKarta.Sklad.Oid)).ToList()
 
                     sklady = DajSklady()
                     typy = DajTypy()
@@ -190,7 +190,7 @@ Namespace EcoSun.Win.Fenrevel
                         Dim zvolenerSklady = DajZvoleneSkladyOid()
 
                         ' Items use the same warehouse filter as the statistics.
-                        kolekciaVyroba = kolekciaVyroba.Where(Function(f) zvolenerSklady.Contains(f.Sklad.Oid)).ToList()
+                        kolekciaVyroba = kolekciaVyroba.Where(Function(f) zvolenerSklady.Contains(f.SkladKarta.Sklad.Oid)).ToList()
                     End If
 
                     Dim kolekciaVyrobaC = New XPCollectionSunDisplay(lUow, GetType(tPolFS), False)

@@ -23,7 +23,7 @@ Partial Public Class TlacakStatistika
 
         ' Only document types that have a code and movement type VyRL are offered.
         Dim collTyp = From s In New XPQuery(Of tDokladTyp)(lUow)
-                      Where Not String.IsNullOrEmpty(s.Kod) And s.TypPohybu.Tpoh = TypPohybu.VyRL
+                      Where Not String.IsNullOrEmpty(s.Kod) And s.TypPohybu.Tpoh = eTpoh.VE
                       Order By s.Kod
 
         BCheckedComboBoxTypy.BindCheckedComboBox(collTyp, "Kod", "Oid", Nothing, Nothing)
