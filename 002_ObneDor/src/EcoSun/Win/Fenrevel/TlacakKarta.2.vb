@@ -241,7 +241,7 @@ Partial Public Class TlacakKarta
                     'teraz z tohto listu vymazem tie riadky ktore nemaju na vstupe ziaden pohyb skladu a hodim cely hotovy list do kolekcie podla ktorej generujem tlac
                     collectionU.RemoveAll()
                     ' A row is dropped only when FInventarZvys, Prichod and Vydaj are all zero.
-                    itemList.RemoveAll(Function(k As tPolFS) (k.FInventarZvys = 0.00 AndAlso k.Prichod = 0.00 AndAlso k.Vydaj = 0.00))
+                    itemList.RemoveAll(Function(k As tPolFS) (k.FInventarZvys = 0.00 AndAlso k.Prijem = 0.00 AndAlso k.Vydaj = 0.00))
                     collectionU.AddRange(itemList)
                     Return collectionU
                 Else
