@@ -338,6 +338,7 @@ Public Class SpolocneAppDataEcoSun
             NastavDat(ldictDatov, "elvenix.dat", ElveNix)
 
             NastavDat(ldictDatov, "jaldebex.dat", Jaldebex)
+            NastavDat(ldictDatov, "stepanow.dat", Stepanow)
             NastavDat(ldictDatov, "float.dat", Float)
             NastavDat(ldictDatov, "duty.dat", Duty)
             NastavDat(ldictDatov, "nts.dat", NoThreadSettings)
