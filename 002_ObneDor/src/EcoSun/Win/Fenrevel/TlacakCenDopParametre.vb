@@ -28,13 +28,13 @@ Public Class TlacakCenDopParametre : Inherits ObneDor.EcoSun.Win.TlacakBase
     ''' Valid only after Inicializacia has set ParaTlaDoklo, which happens only for parent index
     ''' 271.
     ''' </summary>
-    Public ReadOnly Property PocetKopii As Short
+    Public ReadOnly Property PocetKopii As Short Implements ObneDor.EcoSun.Win.iTlacDokladu.PocetKopii
         Get
             Return ParaTlaDoklo.PocetKopiiTlacenychDokladov
         End Get
     End Property
 
-    Public ReadOnly Property ZjednotitKopie As Boolean
+    Public ReadOnly Property ZjednotitKopie As Boolean Implements ObneDor.EcoSun.Win.iTlacDokladu.ZjednotitKopie
         Get
             Return ParaTlaDoklo.ZjednotitKopie
         End Get

@@ -45,13 +45,13 @@ Public Class TlacakCenPonParametre
     ''' Reads ParaTlaDoklo, so it is only valid when the page was built for one of the parent
     ''' indexes that assign it.
     ''' </summary>
-    Public ReadOnly Property PocetKopii() As Short
+    Public ReadOnly Property PocetKopii() As Short Implements iTlacDokladu.PocetKopii
         Get
             Return ParaTlaDoklo.PocetKopiiTlacenychDokladov
         End Get
     End Property
 
-    Public ReadOnly Property ZjednotitKopie() As Boolean
+    Public ReadOnly Property ZjednotitKopie() As Boolean Implements iTlacDokladu.ZjednotitKopie
         Get
             Return ParaTlaDoklo.ZjednotitKopie
         End Get

@@ -41,7 +41,7 @@ Partial Public Class TlacakFVparametre
     ''' <summary>
     ''' No combination of these options is rejected, so this form never blocks printing.
     ''' </summary>
-    Public Overrides Function Validator() As Boolean Implements iTlacDokladu.Validator
+    Public Overrides Function Validator() As Boolean
         Return True
     End Function
 

@@ -174,12 +174,12 @@ Partial Public Class TlacakFVparametre
     ''' Reads the bound settings object. Valid only after Inicializacia has assigned it; before
     ''' that, ParaTlaDoklo is Nothing and this access fails.
     ''' </summary>
-    Public ReadOnly Property PocetKopii As Short
+    Public ReadOnly Property PocetKopii As Short Implements iTlacDokladu.PocetKopii
         Get
             Return ParaTlaDoklo.PocetKopiiTlacenychDokladov
         End Get
     End Property
-    Public ReadOnly Property ZjednotitKopie As Boolean
+    Public ReadOnly Property ZjednotitKopie As Boolean Implements iTlacDokladu.ZjednotitKopie
         Get
             Return ParaTlaDoklo.ZjednotitKopie
         End Get

@@ -26,7 +26,7 @@ Public Class TlacakObratyObalov : Inherits ObneDor.EcoSun.Win.TlacakEcoSun
         lUow = New ObneDor.EcoSun.Data.UnitOfWorkEcoSun(lAplikaciaWinEcoSun.AplikaciaData)
     End Sub
 
-    Public Overrides Function Tlac(Optional odkial As eGroupNastavenieTlace = Fw.Win.eGroupNastavenieTlace.ziadnaGroupaAleboAktualnaGroupa, Optional cotlacim As eTypTlace = eTypTlace.vsetko) As Boolean
+    Public Overrides Function Tlac(odkial As eGroupNastavenieTlace, cotlacim As eTypTlace) As Boolean
 
 
         '' ************************************ parametre TLACE ostanu v kompletnom nastavení tlace

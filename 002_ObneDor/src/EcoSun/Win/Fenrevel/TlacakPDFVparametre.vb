@@ -106,13 +106,13 @@ Public Class TlacakPDFVparametre
         End If
     End Sub
 
-    Public ReadOnly Property PocetKopii As Short
+    Public ReadOnly Property PocetKopii As Short Implements iTlacDokladu.PocetKopii
         Get
             Return ParaTlaDoklo.PocetKopiiTlacenychDokladov
         End Get
     End Property
 
-    Public ReadOnly Property ZjednotitKopie As Boolean
+    Public ReadOnly Property ZjednotitKopie As Boolean Implements iTlacDokladu.ZjednotitKopie
         Get
             Return ParaTlaDoklo.ZjednotitKopie
         End Get
