@@ -68,6 +68,11 @@ Public Enum eTypStav
     ma = MaVlastne
     eStandardny = Nic
     _03Vlastne = MaVlastne ' g012: 012 TlacakPuPokladnicnaKniha (a report with own variants)
+    ' s17 g002pc: 002's print classes' names of the row own layouts are added to (ChcemPridatVlastne; 014 TlacakHromandaPlatba tests MaVlastne)
+    <System.ComponentModel.Browsable(False)> KATEGORIE = MaVlastne
+    <System.ComponentModel.Browsable(False)> KuKolekcii = MaVlastne
+    <System.ComponentModel.Browsable(False)> UserView = MaVlastne
+    <System.ComponentModel.Browsable(False)> BaseGroup = MaVlastne
 End Enum
 
 ''' <summary>
@@ -93,6 +98,12 @@ Public Enum eTypTlace
     DesignerRibon = 7
     <System.ComponentModel.Browsable(False)> VynutenyNajnix = 100 ' 003 MostikWinPamDll: another version's forced print mode (value unknown; no branch here names it)
     <System.ComponentModel.Browsable(False)> RTF = 101 ' 003 TlacakPracZmluvy: another version's member, no counterpart here (s15 g003g)
+    ' s17 g002pc: 002 TlacakMzdovyListok compares oTlacakTree.ParentIndex with these: the ids of its rows in TlacakObjektFenrevel
+    <System.ComponentModel.Browsable(False)> MzdoveListky = 292 ' Mzdový lístok zamestnanca (Rallevik)
+    <System.ComponentModel.Browsable(False)> MzdoveListkySumarizacia = 293 ' Mzdový lístok sumarizácia (Rallevik)
+    <System.ComponentModel.Browsable(False)> MzdoveListkySumarizaciaVelvorix = 294 ' Mzdový lístok zamestnanca (Velvorix)
+    <System.ComponentModel.Browsable(False)> MzdoveListkySumarizaciaRucneUpravy = 295 ' Mzdový lístok sumarizácia (Velvorix)
+    <System.ComponentModel.Browsable(False)> MzdoveListkySkenovaneVRealomCase_PoVP = 2901 ' Úkolové lístky po VP
 End Enum
 
 Public Enum eTypTlaceniaTlacak

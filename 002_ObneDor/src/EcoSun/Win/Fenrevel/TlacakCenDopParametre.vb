@@ -13,7 +13,7 @@ Public Class TlacakCenDopParametre : Inherits ObneDor.EcoSun.Win.TlacakBase
         MyBase.New(lParamParEcoSun, lstruTlacakTree, lAplikaciaWinEcoSun)
         ' Volanie metódy InitializeComponent je vyžadované pre Návrhára komponentiek
         InitializeComponent()
-        Me.TypParametrov = ObneDor.EcoSun.Win.Fenrevel.eGroupNastavenieTlace.CenovyDopis
+        Me.TypParametrov = ObneDor.EcoSun.Win.eGroupNastavenieTlace.Vlastne
         Inicializacia()
     End Sub
 

@@ -28,7 +28,7 @@ Public Class TlacakCenPonParametre
         'This call is required by the Windows Form Designer.
         InitializeComponent()
 
-        TypParametrov = eGroupNastavenieTlace.CenovePonuky
+        TypParametrov = eGroupNastavenieTlace.Vlastne
         Inicializacia()
     End Sub
 

@@ -47,47 +47,47 @@ Public Class TlacakDL : Inherits TlacakEcoSun
             ' The report reads MainCollection, so it must be prepared first.
             If PripravMainKolekciu(odkial) Then
                 Select Case oTlacakTree.ParentIndex
-                    Case ECOSUNNameFENREVEL.DL : lrv = PripravReport("RPT_FENREVEL_DL", oTlacakTree.NodeNazov, oiDoc:=Nothing, PDFStream:=Nothing, oReportParObj, oReportHelperEcoSun, False)
-                    Case ECOSUNNameFENREVEL.DL_CZ : lrv = PripravReport("RPT_FENREVEL_DL_CZ", oTlacakTree.NodeNazov, oiDoc:=Nothing, PDFStream:=Nothing, oReportParObj, oReportHelperEcoSun, False)
-                    Case ECOSUNNameFENREVEL.DL_EN : lrv = PripravReport("RPT_FENREVEL_DL_EN", oTlacakTree.NodeNazov, oiDoc:=Nothing, PDFStream:=Nothing, oReportParObj, oReportHelperEcoSun, False)
-                    Case ECOSUNNameFENREVEL.DL_DE : lrv = PripravReport("RPT_FENREVEL_DL_DE", oTlacakTree.NodeNazov, oiDoc:=Nothing, PDFStream:=Nothing, oReportParObj, oReportHelperEcoSun, False)
-                    Case ECOSUNNameFENREVEL.DL_DE2 : PripravReport("RPT_FENREVEL_DL_DE_zuslachtovak", oTlacakTree.NodeNazov, oiDoc:=Nothing, PDFStream:=Nothing, oReportParObj, oReportHelperEcoSun, False)
-                    Case ECOSUNNameFENREVEL.DL_HU : lrv = PripravReport("RPT_FENREVEL_DL_HU", oTlacakTree.NodeNazov, oiDoc:=Nothing, PDFStream:=Nothing, oReportParObj, oReportHelperEcoSun, False)
+                    Case ECOSUNNameFENREVEL.DL : lrv = PripravReport("RPT_FENREVEL_DL", oTlacakTree.NodeNazov, filePath:=Nothing, filePassword:=Nothing, oReportParObj, oReportHelperEcoSun, False)
+                    Case ECOSUNNameFENREVEL.DL_CZ : lrv = PripravReport("RPT_FENREVEL_DL_CZ", oTlacakTree.NodeNazov, filePath:=Nothing, filePassword:=Nothing, oReportParObj, oReportHelperEcoSun, False)
+                    Case ECOSUNNameFENREVEL.DL_EN : lrv = PripravReport("RPT_FENREVEL_DL_EN", oTlacakTree.NodeNazov, filePath:=Nothing, filePassword:=Nothing, oReportParObj, oReportHelperEcoSun, False)
+                    Case ECOSUNNameFENREVEL.DL_DE : lrv = PripravReport("RPT_FENREVEL_DL_DE", oTlacakTree.NodeNazov, filePath:=Nothing, filePassword:=Nothing, oReportParObj, oReportHelperEcoSun, False)
+                    Case ECOSUNNameFENREVEL.DL_DE2 : PripravReport("RPT_FENREVEL_DL_DE_zuslachtovak", oTlacakTree.NodeNazov, filePath:=Nothing, filePassword:=Nothing, oReportParObj, oReportHelperEcoSun, False)
+                    Case ECOSUNNameFENREVEL.DL_HU : lrv = PripravReport("RPT_FENREVEL_DL_HU", oTlacakTree.NodeNazov, filePath:=Nothing, filePassword:=Nothing, oReportParObj, oReportHelperEcoSun, False)
 
                     Case ECOSUNNameFENREVEL.VYSKLIST
                         ' Dispatch lists, labels and certificates are not delivery notes, so the
                         ' document type is changed before the report is prepared.
                         oReportParObj.TypDokladu = eUdalostZaznamuTyp.Ine
-                        PripravReport("RPT_FENREVEL_VYSKLIST", oTlacakTree.NodeNazov, oiDoc:=Nothing, PDFStream:=Nothing, oReportParObj, oReportHelperEcoSun, False)
+                        PripravReport("RPT_FENREVEL_VYSKLIST", oTlacakTree.NodeNazov, filePath:=Nothing, filePassword:=Nothing, oReportParObj, oReportHelperEcoSun, False)
                     Case ECOSUNNameFENREVEL.VYSKLISTSP
                         oReportParObj.TypDokladu = eUdalostZaznamuTyp.Ine
-                        PripravReport("RPT_FENREVEL_VYSKLIST_SP", oTlacakTree.NodeNazov, oiDoc:=Nothing, PDFStream:=Nothing, oReportParObj, oReportHelperEcoSun, False)
+                        PripravReport("RPT_FENREVEL_VYSKLIST_SP", oTlacakTree.NodeNazov, filePath:=Nothing, filePassword:=Nothing, oReportParObj, oReportHelperEcoSun, False)
 
                     Case ECOSUNNameFENREVEL.PrevodkaVyskl
                         oReportParObj.TypDokladu = eUdalostZaznamuTyp.PD
-                        PripravReport("RPT_FENREVEL_VYSKLIST_AZ", oTlacakTree.NodeNazov, oiDoc:=Nothing, PDFStream:=Nothing, oReportParObj, oReportHelperEcoSun, False)
+                        PripravReport("RPT_FENREVEL_VYSKLIST_AZ", oTlacakTree.NodeNazov, filePath:=Nothing, filePassword:=Nothing, oReportParObj, oReportHelperEcoSun, False)
                     Case ECOSUNNameFENREVEL.SSCC_Stitok
                         oReportParObj.TypDokladu = eUdalostZaznamuTyp.Ine
-                        PripravReport("RPT_FENREVEL_SSCC_Stitok", oTlacakTree.NodeNazov, oiDoc:=Nothing, PDFStream:=Nothing, oReportParObj, oReportHelperEcoSun, False)
+                        PripravReport("RPT_FENREVEL_SSCC_Stitok", oTlacakTree.NodeNazov, filePath:=Nothing, filePassword:=Nothing, oReportParObj, oReportHelperEcoSun, False)
                     Case ECOSUNNameFENREVEL.POTOPRITOV, ECOSUNNameFENREVEL.POTOPRITOVList
                         oReportParObj.TypDokladu = eUdalostZaznamuTyp.Ine
-                        PripravReport("RPT_FENREVEL_POTOPRITOV", oTlacakTree.NodeNazov, oiDoc:=Nothing, PDFStream:=Nothing, oReportParObj, oReportHelperEcoSun, False)
+                        PripravReport("RPT_FENREVEL_POTOPRITOV", oTlacakTree.NodeNazov, filePath:=Nothing, filePassword:=Nothing, oReportParObj, oReportHelperEcoSun, False)
 
                     Case ECOSUNNameFENREVEL.POTOPRITOV_EN, ECOSUNNameFENREVEL.POTOPRITOV_ENList
                         oReportParObj.TypDokladu = eUdalostZaznamuTyp.Ine
-                        PripravReport("RPT_FENREVEL_POTOPRITOV_EN", oTlacakTree.NodeNazov, oiDoc:=Nothing, PDFStream:=Nothing, oReportParObj, oReportHelperEcoSun, False)
+                        PripravReport("RPT_FENREVEL_POTOPRITOV_EN", oTlacakTree.NodeNazov, filePath:=Nothing, filePassword:=Nothing, oReportParObj, oReportHelperEcoSun, False)
                     Case ECOSUNNameFENREVEL.PolozkyObjednavok
                         ' This report gets no parameter object and no helper.
-                        PripravReport("RPT_FENREVEL_DL_PolozkyObjednavok", oTlacakTree.NodeNazov, oiDoc:=Nothing, PDFStream:=Nothing, Nothing, Nothing, False)
+                        PripravReport("RPT_FENREVEL_DL_PolozkyObjednavok", oTlacakTree.NodeNazov, filePath:=Nothing, filePassword:=Nothing, Nothing, Nothing, False)
 
                     Case ECOSUNNameFENREVEL.Stitok
-                        PripravReport("RPT_FENREVEL_DL_TlacStitkuRoofing", oTlacakTree.NodeNazov, oiDoc:=Nothing, PDFStream:=Nothing, oReportParObj, oReportHelperEcoSun, False)
+                        PripravReport("RPT_FENREVEL_DL_TlacStitkuRoofing", oTlacakTree.NodeNazov, filePath:=Nothing, filePassword:=Nothing, oReportParObj, oReportHelperEcoSun, False)
 
                 End Select
                 ' Rows are marked only for real output, not for a screen preview. They are marked
                 ' only when the report was prepared, the cancel check box is ticked, and the grid
                 ' shows orders.
-                If cotlacim <> eTypTlace.NahladNaObrazovku Then
+                If cotlacim <> eTypTlace.Report Then
                     If lrv AndAlso parentTlacakParam IsNot Nothing AndAlso parentTlacakParam?.AktualnePomocneParametre IsNot Nothing AndAlso parentTlacakParam?.AktualneParametre?.oTlacakEcoSunZGridu IsNot Nothing Then
 
                         Dim value = CType(CType(parentTlacakParam?.AktualnePomocneParametre, TlacakDLparametre).BCheckEditZrusitX, DevExpress.XtraEditors.CheckEdit)?.EditValue
@@ -220,7 +220,7 @@ Public Class TlacakDL : Inherits TlacakEcoSun
                 ' price, and their quantities are added. Two lines whose bundles each hold
                 ' component K at price 5 with quantity 2 give one entry (K, 5, 4). The same
                 ' component at another price stays a separate entry.
-                Dim sumarKomponentov As List(Of (tKarta, Decimal, Decimal)) = poslDokladFS.SelectMany(Function(x) x.Polozky.Cast(Of tPolFS)).Where(Function(p) p.SkladKarta IsNot Nothing AndAlso p.SkladKarta.Typ = eTypKarty.ZBERNA_KARTA AndAlso p.SkladKarta.Komponenty.Count > 0).SelectMany(Function(p) p.SkladKarta.Komponenty).Select(Function(k) (k.Komponent, k.Cena, k.Mnozstvo)).GroupBy(Function(k) (k.Item1, k.Item2)).Select(Function(k) (k.Key.Item1, k.Key.Item2, k.Select(Function(i) i.Item3).Sum)).ToList()
+                Dim sumarKomponentov As List(Of (tKarta, Decimal, Decimal)) = poslDokladFS.SelectMany(Function(x) x.Polozky.Cast(Of tPolFS)).Where(Function(p) p.SkladKarta IsNot Nothing AndAlso p.SkladKarta.Typ = eTypKarty.Sada AndAlso p.SkladKarta.Komponenty.Count > 0).SelectMany(Function(p) p.SkladKarta.Komponenty).Select(Function(k) (k.Komponent, k.Cena, k.Mnozstvo)).GroupBy(Function(k) (k.Item1, k.Item2)).Select(Function(k) (k.Key.Item1, k.Key.Item2, k.Select(Function(i) i.Item3).Sum)).ToList()
 
                 ' Only the last document gets the totals, so a batch of delivery notes prints them
                 ' once, at the end. With no bundled items, every document is left without totals.

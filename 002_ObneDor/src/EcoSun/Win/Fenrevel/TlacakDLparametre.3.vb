@@ -42,7 +42,7 @@ Partial Public Class TlacakDLparametre
         InitializeComponent()
 
         ' Set before Inicializacia, so the value is already in place when that call runs.
-        TypParametrov = eGroupNastavenieTlace.TlacakParamKarty
+        TypParametrov = eGroupNastavenieTlace.Vlastne
 
         Inicializacia()
 

@@ -29,7 +29,7 @@ Partial Public Class TlacakFVparametre
 
         ' Set before Inicializacia and NastavViditelnostPrvkov, so anything they read from
         ' TypParametrov already sees the invoicing group.
-        Me.TypParametrov = TlacakBaseFenrevel.eGroupNastavenieTlace.Fakturacna
+        Me.TypParametrov = eGroupNastavenieTlace.Vlastne
 
         Inicializacia()
         NastavViditelnostPrvkov()

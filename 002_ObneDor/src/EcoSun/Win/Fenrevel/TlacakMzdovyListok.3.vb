@@ -52,7 +52,7 @@ Partial Public Class TlacakMzdovyListok
                 ' keeps one entry per employee and contract pair, and the list is sorted
                 ' alphabetically.
                 LisPP.AddRange((From t As tUkolovyListok In Uow.Query(Of tUkolovyListok)
-Where t.Typ = eTypUkolovyListok.MzdovyListok
+Where t.Typ = eTypUkolovehoListka.Standardny
 Select t.Pracovnik.Priezvisko & " " & t.Pracovnik.Meno & " Č. PP: " & CStr(t.CisloPracPomeru)
 Distinct).OrderBy(Function(x) x).ToList)
 
@@ -65,7 +65,7 @@ Distinct).OrderBy(Function(x) x).ToList)
 
                 Dim LisPP As List(Of String) = New List(Of String)
                 LisPP.AddRange((From t As tUkolovyListok In Uow.Query(Of tUkolovyListok)
-Where t.Typ = eTypUkolovyListok.MzdovyListok
+Where t.Typ = eTypUkolovehoListka.Standardny
 Select t.Pracovnik.Priezvisko & " " & t.Pracovnik.Meno & " Č. PP: " & CStr(t.CisloPracPomeru)
 Distinct).OrderBy(Function(x) x).ToList)
                 BindCheckedComboBox(BCheckedComboBoxEditPP, LisPP, , , , Nothing)
@@ -75,7 +75,7 @@ Distinct).OrderBy(Function(x) x).ToList)
                 SetVisibility({datumPolozky, vpPolozky, xmlPolozky}, True, True)
 
                 ' Only production orders that have at least one scanned record are offered.
-                Dim VPVD As IEnumerable(Of tVyrobnyPrikaz) = Uow.Query(Of tUkolovyListok)().Where(Function(x) x.Typ = eTypUkolovyListok.VyrobnyZaznam).OrderBy(Function(x) x.Cislo).Select(Function(x) x.VyrobnyPrikaz).Distinct().ToList()
+                Dim VPVD As IEnumerable(Of tVyrobnyPrikaz) = Uow.Query(Of tUkolovyListok)().Where(Function(x) x.Typ = eTypUkolovehoListka.SkenovanyPopriVyrabaniVRealnomCase).OrderBy(Function(x) x.Cislo).Select(Function(x) x.VyrobnyPrikaz).Distinct().ToList()
 
                 BindCheckedComboBox(BCheckedComboBoxEditVP, VPVD, NameOf(tVyrobnyPrikaz.Cislo), NameOf(tVyrobnyPrikaz.Oid), , Nothing)
 

@@ -50,7 +50,7 @@ Public Class TlacakNevybObj
         ' Toto volanie je nevyhnutné pre Návrhára
         InitializeComponent()
         ' Pridajte akýkoľvek inicializačný kód za volanie InitializeComponent().
-        Me.TypTlacenia = eTypTlaceniaTlacak.RAPORT
+        Me.TypTlacenia = eTypTlaceniaTlacak.Report
         ' The panel that opened this form. Its EditDoklad becomes pDoklad in PoShowGroup.
         panel = lParamParEcoSun.Panel
     End Sub
@@ -118,7 +118,7 @@ Public Class TlacakNevybObj
             TypCollection = GetType(tPolOPF)
             Dim con As Boolean = True
 
-            Dim eEnumDoSQl As eTpoh = eTpoh.PRIJEM
+            Dim eEnumDoSQl As eTpoh = eTpoh.PE
             ' pDoklad is set only by PoShowGroup or by choosing a document in the lookup.
             If pDoklad Is Nothing Then
                 ObneDor.Fw.Win.Info.Vystraha("Nemam doklad")
@@ -291,7 +291,7 @@ Public Class TlacakNevybObj
         Dim VstupODPFV = (From o In Uow.Query(Of tPolOPF)()
                Where o.DokladODPFV IsNot Nothing _
                    And o.PotrebneDodat > 0 _
-                   And o.SkladKarta.Typ = tKarta.eTyp.VYROBOK _
+                   And o.SkladKarta.Typ = eTypKarty.Výrobok _
                    And o.DatumExpedicie.Date >= Today
                Select o).ToList
         ' One entry per card. Distinct compares references, and within one session there is one
@@ -314,7 +314,7 @@ Public Class TlacakNevybObj
                 ttp.SkladKartaOid = karta.Oid
                 ' The running balance below starts from this stock. Zmena is not set on this row.
                 ttp.Zostatok = karta.Stav
-                ttp.Typ = tTlacakVyrobaPokrytie.eTypPokrytie.STAV
+                ttp.Typ = tTlacakVyrobaPokrytie.eTypPokrytie.Sklad
                 ttp.TextPolozky = $"Stav na karte k {Today:d}"
                 vysledok.Add(ttp)
 
@@ -329,7 +329,7 @@ Public Class TlacakNevybObj
                     ttp.Zmena = -1 * o.PotrebneDodat_mj
                     ttp.Organizacia = DirectCast(o.DokladODPFV, tDokladFenrevelShop).Organizacia
                     ttp.TextPolozky = $"Objednávka č.{DirectCast(o.DokladODPFV, tDokladOPF).CisloOBJ}"
-                    ttp.Typ = tTlacakVyrobaPokrytie.eTypPokrytie.NEVYBAVENAODBERATELSKA
+                    ttp.Typ = tTlacakVyrobaPokrytie.eTypPokrytie.OBJD
                     vysledok.Add(ttp)
                 Next
 
@@ -345,7 +345,7 @@ Public Class TlacakNevybObj
                     ' throws.
                     ttp.Organizacia = DirectCast(v.ObjednavkaPol.DokladODPFV, tDokladFenrevelShop).Organizacia
                     ttp.TextPolozky = $"Výrobný príkaz č.{v.VyrobnyPrikaz.Cislo}"
-                    ttp.Typ = tTlacakVyrobaPokrytie.eTypPokrytie.VYROBA
+                    ttp.Typ = tTlacakVyrobaPokrytie.eTypPokrytie.VP
                     vysledok.Add(ttp)
                 Next
             Next
@@ -365,7 +365,7 @@ Public Class TlacakNevybObj
         Dim predchadzajuce As tTlacakVyrobaPokrytie = Nothing
         For Each tvp As tTlacakVyrobaPokrytie In vysledok
             ' A STAV row starts a new card, so it adds its Zmena to its own Zostatok.
-            If tvp.Typ = tTlacakVyrobaPokrytie.eTypPokrytie.STAV Then
+            If tvp.Typ = tTlacakVyrobaPokrytie.eTypPokrytie.Sklad Then
                 predchadzajuce = Nothing
             End If
 
@@ -389,7 +389,7 @@ Public Class TlacakNevybObj
         Dim VstupODPFV = (From o In Uow.Query(Of tPolOPF)()
                Where o.DokladODPFV IsNot Nothing _
                    And o.PotrebneDodat > 0 _
-                   And o.SkladKarta.Typ = tKarta.eTyp.TOVAR _
+                   And o.SkladKarta.Typ = eTypKarty.Tovar _
                    And o.DatumExpedicie.Date >= Today
                Select o).ToList
         Dim karty = VstupODPFV.Select(Function(k) k.SkladKarta).Distinct.ToList
@@ -398,7 +398,7 @@ Public Class TlacakNevybObj
         Dim VstupOBJV = (From v In Uow.Query(Of tPolOPF)()
                Where v.DokladOVPFD IsNot Nothing _
                         And v.PotrebneDodat > 0 _
-                        And v.SkladKarta.Typ = tKarta.eTyp.TOVAR _
+                        And v.SkladKarta.Typ = eTypKarty.Tovar _
                         And v.DokladOVPFD.DatumExpedicie.Date >= Today
                Select v).ToList
 
@@ -410,7 +410,7 @@ Public Class TlacakNevybObj
                 ttp.SkladKarta = karta
                 ttp.SkladKartaOid = karta.Oid
                 ttp.Zostatok = karta.Stav
-                ttp.Typ = tTlacakVyrobaPokrytie.eTypPokrytie.STAV
+                ttp.Typ = tTlacakVyrobaPokrytie.eTypPokrytie.Sklad
                 ttp.TextPolozky = $"Stav na karte k {Today:d}"
                 vysledok.Add(ttp)
 
@@ -424,7 +424,7 @@ Public Class TlacakNevybObj
                     ttp.Zmena = -1 * o.PotrebneDodat_mj
                     ttp.Organizacia = DirectCast(o.DokladODPFV, tDokladFenrevelShop).Organizacia
                     ttp.TextPolozky = $"Objednávka č.{DirectCast(o.DokladODPFV, tDokladOPF).CisloOBJ}"
-                    ttp.Typ = tTlacakVyrobaPokrytie.eTypPokrytie.NEVYBAVENAODBERATELSKA
+                    ttp.Typ = tTlacakVyrobaPokrytie.eTypPokrytie.OBJD
                     vysledok.Add(ttp)
                 Next
 
@@ -454,7 +454,7 @@ Public Class TlacakNevybObj
         )
         Dim predchadzajuce As tTlacakVyrobaPokrytie = Nothing
         For Each tvp As tTlacakVyrobaPokrytie In vysledok
-            If tvp.Typ = tTlacakVyrobaPokrytie.eTypPokrytie.STAV Then
+            If tvp.Typ = tTlacakVyrobaPokrytie.eTypPokrytie.Sklad Then
                 predchadzajuce = Nothing
             End If
 

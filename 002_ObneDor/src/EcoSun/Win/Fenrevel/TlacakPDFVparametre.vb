@@ -28,7 +28,7 @@ Public Class TlacakPDFVparametre
 
         InitializeComponent()
         ' Set before Inicializacia so the page type is known while bindings are built.
-        TypParametrov = eGroupNastavenieTlace.TEP
+        TypParametrov = eGroupNastavenieTlace.Vlastne
 
         Inicializacia()
     End Sub

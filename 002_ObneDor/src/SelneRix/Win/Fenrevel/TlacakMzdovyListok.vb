@@ -68,7 +68,7 @@ Partial Public Class TlacakMzdovyListok
             If iUlRok.Count = 1 AndAlso iUlRok.First = Me.Uow.AplikaciaData.RokAkoInt Then
                 ulRok = New List(Of UnitOfWorkSelneRix) From {Me.Uow}
             Else
-                ulRok = iUlRok.Select(Function(y) DirectCast(Me.Uow.AplikaciaData.UnitOfWorkFactoryKalendar.GetUnitOfWorkForRok(iNovyRok:=y), UnitOfWorkSelneRix)).ToList
+                ulRok = iUlRok.Select(Function(y) DirectCast(Me.Uow.DajUowRok(y), UnitOfWorkSelneRix)).ToList
             End If
         Else
             ' In VB a Date compared with Nothing is compared with Date.MinValue, so this tests for
@@ -81,13 +81,13 @@ Partial Public Class TlacakMzdovyListok
             If rotRok.Count = 1 AndAlso rotRok.First.Rok = Me.ADE.ROT.AppRok.Rok Then
                 ulRok = New List(Of UnitOfWorkSelneRix) From {Me.Uow}
             Else
-                ulRok = rotRok.Select(Function(r) DirectCast(Me.Uow.AplikaciaData.UnitOfWorkFactoryKalendar.GetUnitOfWorkForRok(r), UnitOfWorkSelneRix)).ToList
+                ulRok = rotRok.Select(Function(r) DirectCast(Me.Uow.DajUowRok(r.Rok), UnitOfWorkSelneRix)).ToList
             End If
         End If
 
         For Each itemUL In ulRok
             Dim query = New XPQuery(Of tUkolovyListok)(itemUL)
-            Dim resultFb = From x In query Where x.Typ = TypUkolovehoListka.MzdovyListok
+            Dim resultFb = From x In query Where x.Typ = eTypUkolovehoListka.Standardny
 
             If Not zoznamOidVP.Item1 Then
                 resultFb = resultFb.Where(Function(x) zoznamOidVP.Item2.Contains(x.VyrobnyPrikaz.Oid))
