@@ -271,7 +271,7 @@ Partial Public Class TlacakInvPodklad
             xPListInv = xPListInv.Where(Function(x) x.SkupinaOid = VlastnyEditObject.TovSkupina.Oid).ToList
         End If
         ' Consignment cards are dropped unless explicitly requested.
-        If VlastnyEditObject.KomisneKarty = False Then xPListInv = xPListInv.Where(Function(k) Not k.CharakterKar = eCharakterKarty.Komisna).ToList
+        If VlastnyEditObject.KomisneKarty = False Then xPListInv = xPListInv.Where(Function(k) Not k.CharakterKar = eCharakterKarty.Komis).ToList
 
         Dim xPListIn1 = xPListInv.Where(Function(x) x.StavKDatumu <> 0).ToList
         Dim xPListIn2 = xPListInv.Where(Function(x) x.StavObdo <> 0).ToList

@@ -185,7 +185,7 @@ Public Class TlacakDL : Inherits TlacakEcoSun
             Uow = New UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
 
             Dim pomXPServerCollectionSourceSun As New XPServerCollectionSourceSun(Uow, DajTypDokladu(), CriteriaOperator.Parse("DL = ?", True), False)
-            SpolFun.BindXpoGridLookup(BGridLookUpEditRegistracnyList, "Cislo", pomXPServerCollectionSourceSun, , New String() {"Cislo", "Organizacia.Nazov"})
+            SpolFun.BindXpoGridLookup(BGridLookUpEditRegistracnyList, "Cislo", pomXPServerCollectionSourceSun, "", New String() {"Cislo", "Organizacia.Nazov"})
         End If
     End Sub
     ''' <summary>

@@ -44,7 +44,7 @@ Public Class TlacakObratyObalov : Inherits ObneDor.EcoSun.Win.TlacakEcoSun
                 ' which report is chosen here and in ChcemPridatVlastne.
                 Select Case CType(EditSposobZoradenia.EditValue, String)
                     Case Fw.Base.Retazce.GetEnumDescription(eSposobZotriedeniaKnihyFaktur.podlaDatumuPlnenia)
-                        PripravReport("RPT_FENREVEL_ObratyObalov", oTlacakTree.NodeNazov, parObj:=lParobj)
+                        PripravReport("RPT_FENREVEL_ObratyObalov", oTlacakTree.NodeNazov, lReportParObj:=lParobj)
                 End Select
 
             End If
