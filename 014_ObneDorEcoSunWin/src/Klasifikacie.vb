@@ -138,6 +138,7 @@ Public Enum eTypTlaceniaTlacak
     <System.ComponentModel.Browsable(False)> tlacakExportPDF = Report
     <System.ComponentModel.Browsable(False)> TlacakKolekcie = Report
     <System.ComponentModel.Browsable(False)> TlacRozsirene = Report
+    <System.ComponentModel.Browsable(False)> ExportIdDokladov = Report ' s17 g002pc: 002 TlacakDSNPdf/TlacakDSNXml (same rule)
     <System.ComponentModel.Browsable(False)> TlacSestava = Report
     <System.ComponentModel.Browsable(False)> Vyber = Report
     <System.ComponentModel.Browsable(False)> Vybrane = Report

@@ -261,6 +261,8 @@ Public Enum eTypZbernyDoklad
     <System.ComponentModel.Browsable(False)> ZberVoVŠeobecný = 71
     <System.ComponentModel.Browsable(False)> Pevny = 72
     <System.ComponentModel.Browsable(False)> VP = 73
+    ' s17 g002pc: the other version's EET summary document 002 TlacakDL's delivery-note filter names (no such documents here)
+    <System.ComponentModel.Browsable(False)> EET_HD = 74
 End Enum
 
 Public Enum eTypZbernaPolozka

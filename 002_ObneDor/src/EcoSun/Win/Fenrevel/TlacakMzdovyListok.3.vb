@@ -39,7 +39,7 @@ Partial Public Class TlacakMzdovyListok
                 ' A fresh settings object holds the checked selection for the summary.
                 Pracovnik = New NastaveniaTlaceMzdovyListok()
                 pracovnici = Uow.Query(Of tOsoba)().Where(Function(p) p.Organizacia.Oid = ADE.Nastavenia.Global.VlastnaOrganizacia.Oid).OrderBy(Function(p) p.OSC)
-                BindCheckedComboBox(BCheckedComboBoxEditPracovnik, pracovnici, NameOf(Pracovnik.CeleMenoCislo), NameOf(Pracovnik.Oid), NameOf(Pracovnik.Pracovnik), Pracovnik.Pracovnik)
+                BindCheckedComboBox(BCheckedComboBoxEditPracovnik, pracovnici, NameOf(tOsoba.CeleMenoCislo), NameOf(tOsoba.Oid), NameOf(Pracovnik.Pracovnik), Pracovnik.Pracovnik)
 
 
             Case eTypTlace.MzdoveListkySumarizaciaVelvorix
@@ -56,7 +56,7 @@ Where t.Typ = eTypUkolovehoListka.Standardny
 Select t.Pracovnik.Priezvisko & " " & t.Pracovnik.Meno & " Č. PP: " & CStr(t.CisloPracPomeru)
 Distinct).OrderBy(Function(x) x).ToList)
 
-                BindCheckedComboBox(BCheckedComboBoxEditPP, LisPP, , , , Nothing)
+                BindCheckedComboBox(BCheckedComboBoxEditPP, LisPP, "", "", , Nothing)
 
 
             Case eTypTlace.MzdoveListkySumarizaciaRucneUpravy
@@ -68,7 +68,7 @@ Distinct).OrderBy(Function(x) x).ToList)
 Where t.Typ = eTypUkolovehoListka.Standardny
 Select t.Pracovnik.Priezvisko & " " & t.Pracovnik.Meno & " Č. PP: " & CStr(t.CisloPracPomeru)
 Distinct).OrderBy(Function(x) x).ToList)
-                BindCheckedComboBox(BCheckedComboBoxEditPP, LisPP, , , , Nothing)
+                BindCheckedComboBox(BCheckedComboBoxEditPP, LisPP, "", "", , Nothing)
 
             Case eTypTlace.MzdoveListkySkenovaneVRealomCase_PoVP
 

@@ -124,7 +124,7 @@ Partial Public Class TlacakMzdovyListok
         AplikaciaWin.WaitKolieskoAKratkyTextStart("Export XML", "Spracovanie úkolových lístkov...", FindForm)
 
         ' Each message first ends the wait indicator so the message box is not hidden behind it.
-        Dim ExportInfo As cc(Of String) = Sub(text)
+        Dim ExportInfo As Action(Of String) = Sub(text)
                                               AplikaciaWin.WaitKolieskoAKratkyTextEnd()
                                               Info.Oznam(text)
                                           End Sub
