@@ -27,8 +27,8 @@ Partial Public Class TlacakMzdovyListok
         End If
         parentTlacakParam.objtParametreReport.Parameter1 = strPeriod
 
-        For Each pracovnik In DajNastaveniaTlacePracovniciComboBox()
-            Dim lOid As Guid = pracovnik.Oid
+        For Each lOsoba As tOsoba In DajNastaveniaTlacePracovniciComboBox()
+            Dim lOid As Guid = lOsoba.Oid
             Dim listky = (From ml In New XPQuery(Of tUkolovyListok)(Uow)
                           Where ml.Typ = eTypUkolovehoListka.Standardny AndAlso ml.Pracovnik.Oid = lOid
                           Select ml).ToList.
@@ -37,7 +37,7 @@ Partial Public Class TlacakMzdovyListok
 
             Dim riadok As New tMzdovyListokReportSumarizacia(Uow)
             riadok.ObdobieARok = strPeriod
-            riadok.OscMenoPriezvisko = String.Format("{0} {1} {2}", pracovnik.OSC, pracovnik.Meno, pracovnik.Priezvisko)
+            riadok.OscMenoPriezvisko = String.Format("{0} {1} {2}", lOsoba.OSC, lOsoba.Meno, lOsoba.Priezvisko)
             riadok.OdpracovanyCas = listky.Aggregate(TimeSpan.Zero, Function(s, ml) s + ml.MnozstvoCasuE)
             riadok.Mzda = listky.Sum(Function(ml) ml.MzdaE)
             objRetColl.Add(riadok)
