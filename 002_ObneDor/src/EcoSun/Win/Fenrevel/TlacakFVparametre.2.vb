@@ -29,7 +29,7 @@ Partial Public Class TlacakFVparametre
 
         ' Set before Inicializacia and NastavViditelnostPrvkov, so anything they read from
         ' TypParametrov already sees the invoicing group.
-        Me.TypParametrov = TlacakBaseFenrevel.eGroupNastavenieTlace.Fakturacna
+        Me.TypParametrov = eGroupNastavenieTlace.Vlastne
 
         Inicializacia()
         NastavViditelnostPrvkov()
@@ -41,7 +41,7 @@ Partial Public Class TlacakFVparametre
     ''' <summary>
     ''' No combination of these options is rejected, so this form never blocks printing.
     ''' </summary>
-    Public Overrides Function Validator() As Boolean Implements iTlacDokladu.Validator
+    Public Overrides Function Validator() As Boolean
         Return True
     End Function
 
