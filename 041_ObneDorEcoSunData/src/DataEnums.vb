@@ -812,6 +812,11 @@ Public Enum eDmvDruhKaroserie
     BB = 2
     BC = 3
     BD = 4
+    ' s17g012k: 012 EditDmvVykazDetail_2025's tractor / semi-trailer kinds of another version (its Ťahač / Náves boxes)
+    <Browsable(False)> TAHAC_OSOBNY = 5
+    <Browsable(False)> TAHAC_NAKLADNY = 6
+    <Browsable(False)> NAVES_OSOBNY = 7
+    <Browsable(False)> NAVES_NAKLADNY = 8
 End Enum
 
 ''' <summary>

@@ -544,6 +544,10 @@ Public Enum eDmvZmenaSadzbyPreKategoriu
     <Description("Zníženie 60%")> O4_zníženie60 = 9
     <Description("Zvýšenie 10%")> L_M_zvýšenie10 = 10
     <Description("Zvýšenie 20%")> L_M_zvýšenie20 = 11
+    ' s17g012k: 012 ExportToXmlDmv's 2025 layout (r14zvysenieSadzby 30/40/50) names these increases on this enum; values as in eDmvZmenaSadzbyPreKategoriu25
+    <Browsable(False)> <Description("Zvýšenie 30%")> SenkePlus30 = 12
+    <Browsable(False)> <Description("Zvýšenie 40%")> SenkePlus40 = 13
+    <Browsable(False)> <Description("Zvýšenie 50%")> SenkePlus50 = 14
 End Enum
 
 Public Enum eDmvZmenaSadzbyPreKategoriu25

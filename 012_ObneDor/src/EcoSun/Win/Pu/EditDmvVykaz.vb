@@ -111,9 +111,9 @@ Namespace EcoSun.Win.Pu
             BCheckEditDruhDPpriznanie.Checked() = False
             BCheckEditDruhDPdodatocne.Checked() = False
             BCheckEditDruhDPopravne.Checked() = False
-            If EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Priznanie Then
+            If EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Daňové_priznanie Then
                 BCheckEditDruhDPpriznanie.Checked() = True
-            ElseIf EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.PriznanieDocasne Then
+            ElseIf EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Dodatočné_daňové_priznanie Then
                 BCheckEditDruhDPdodatocne.Checked() = True
             Else
                 BCheckEditDruhDPopravne.Checked() = True
@@ -127,17 +127,17 @@ Namespace EcoSun.Win.Pu
             BCheckEditPodavaZastupca.Checked() = False
             ' If none of these values match, every box stays unchecked. Saving maps that state to
             ' SamPoniznyPodpisany.
-            If EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Dedic Then
+            If EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Dedič Then
                 BCheckEditPodavaDedic.Checked() = True
-            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Likvidator Then
+            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Likvidátor Then
                 BCheckEditPodavaLikvidator.Checked() = True
-            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Nastupca Then
+            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Právny_nástupca Then
                 BCheckEditPodavaNastupca.Checked() = True
-            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Spravca Then
+            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Správca_v_konkurznom_konaní Then
                 BCheckEditPodavaSpravca.Checked() = True
-            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Statutar Then
+            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Štatutárny_zástupca Then
                 BCheckEditPodavaStatutar.Checked() = True
-            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Zastupca Then
+            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Zástupca Then
                 BCheckEditPodavaZastupca.Checked() = True
             Else
 
@@ -146,10 +146,10 @@ Namespace EcoSun.Win.Pu
             BCheckEditZiadamPreplatok.Checked() = EditObjectVykaz.ZiadamPreplatok
             ' NIC, or any other value, leaves both refund boxes unchecked. Saving maps that state
             ' back to NIC.
-            If EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.PostovaPoukazka Then
+            If EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.Poukazkou Then
                 BCheckEditPostPoukazka.Checked() = True
                 BCheckEditNaUcet.Checked() = False
-            ElseIf EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.PrevodomNaUcet Then
+            ElseIf EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.Na_ucet Then
                 BCheckEditPostPoukazka.Checked() = False
                 BCheckEditNaUcet.Checked() = True
             Else
@@ -165,9 +165,9 @@ Namespace EcoSun.Win.Pu
                 BCheckEditB01FO.Checked = False
                 BCheckEditB01PO.Checked = False
                 BCheckEditB01ZO.Checked = False
-                If EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.FO Then
+                If EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.FyzickáOsoba Then
                     BCheckEditB01FO.Checked = True
-                ElseIf EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.PO Then
+                ElseIf EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.PrávnickáOsoba Then
                     BCheckEditB01PO.Checked = True
                 Else
                     BCheckEditB01ZO.Checked = True
@@ -215,41 +215,41 @@ Namespace EcoSun.Win.Pu
         ''' </summary>
         Private Sub EditUctZav_BeforeEditObjectSave() Handles Me.BeforeEditObjectSave
             If BCheckEditB01FO.Checked Then
-                EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.FO
+                EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.FyzickáOsoba
             ElseIf BCheckEditB01PO.Checked Then
-                EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.PO
+                EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.PrávnickáOsoba
             Else
-                EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.ZO
+                EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.ZahraničnáOsobaNemáIČDPH
             End If
             If BCheckEditDruhDPpriznanie.Checked Then
-                EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Priznanie
+                EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Daňové_priznanie
             ElseIf BCheckEditDruhDPdodatocne.Checked Then
-                EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.PriznanieDocasne
+                EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Dodatočné_daňové_priznanie
             Else
-                EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.PriznaniePopravne
+                EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Opravné_daňové_priznanie
             End If
             If BCheckEditPodavaDedic.Checked Then
-                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Dedic
+                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Dedič
             ElseIf BCheckEditPodavaLikvidator.Checked Then
-                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Likvidator
+                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Likvidátor
             ElseIf BCheckEditPodavaNastupca.Checked Then
-                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Nastupca
+                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Právny_nástupca
             ElseIf BCheckEditPodavaSpravca.Checked Then
-                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Spravca
+                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Správca_v_konkurznom_konaní
             ElseIf BCheckEditPodavaStatutar.Checked Then
-                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Statutar
+                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Štatutárny_zástupca
             ElseIf BCheckEditPodavaZastupca.Checked Then
-                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Zastupca
+                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Zástupca
             Else
-                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.SamPoniznyPodpisany
+                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Nikto
             End If
 
             If BCheckEditPostPoukazka.Checked Then
-                EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.PostovaPoukazka
+                EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.Poukazkou
             ElseIf BCheckEditNaUcet.Checked Then
-                EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.PrevodomNaUcet
+                EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.Na_ucet
             Else
-                EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.NIC
+                EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.NeziadamPreplatok
             End If
             ' Vehicles are loaded into the return only when a new record is first saved.
             If EditObjectVykaz.NovyZaznam Then
@@ -363,7 +363,7 @@ Namespace EcoSun.Win.Pu
                     End If
                 End If
 
-            ElseIf lAktualnyZamestnavatel.PravnySubjekt = EnumPravnySubjekt.PravnickaOsoba Then
+            ElseIf lAktualnyZamestnavatel.PravnySubjekt = EnumPravnySubjekt.Právnický Then
                 BCheckEditB01FO.Checked = False
                 BCheckEditB01PO.Checked = True
                 BCheckEditB01ZO.Checked = False

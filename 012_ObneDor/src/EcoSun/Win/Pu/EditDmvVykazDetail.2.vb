@@ -10,7 +10,7 @@ Partial Public Class EditDmvVykazDetail
     Private Sub InitProperties()
         ' In take-over mode the line is attached to its parent return before any binding runs. The
         ' period labels read Vykaz later.
-        If EditMod = eEditMod.emPrevziat And ParentObject IsNot Nothing Then EditDetail.Vykaz = CType(ParentObject, tDmvVykaz)
+        If EditMod = EditMod.emPrevzaty And ParentObject IsNot Nothing Then EditDetail.Vykaz = CType(ParentObject, tDmvVykaz)
 
         Text = EditDetail.Vozidlo.SpzNazov
         BindXpoLookupView(BLookUpVozidlo, "SpzNazov", GetView(Of tMotoroveVozidlo)(), "Vozidlo!", {"SpzNazov"})
@@ -99,27 +99,27 @@ Partial Public Class EditDmvVykazDetail
 
         ' Each category maps to exactly one box. Ziaden, and any value not listed, falls through
         ' to Else and leaves the line with no box ticked.
-        If EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Len15 Then
+        If EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie15 Then
             BCheckEditVoz1L15.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Len20 Then
+        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie20 Then
             BCheckEditVoz1L20.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Len25 Then
+        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie25 Then
             BCheckEditVoz1L25.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Handicap_10 Then
+        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10 Then
             BCheckEditVoz1N10.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Handicap_20 Then
+        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20 Then
             BCheckEditVoz1N20.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Mot10 Then
+        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie10 Then
             BCheckEditVoz1M10.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Mot20 Then
+        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie20 Then
             BCheckEditVoz1M20.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Mot30 Then
+        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie30 Then
             BCheckEditVoz1M30.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Mot40 Then
+        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie40 Then
             BCheckEditVoz1M40.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Mot50 Then
+        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie50 Then
             BCheckEditVoz1M50.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Sk60 Then
+        ElseIf EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.O4_zníženie60 Then
             BCheckEditVoz12O60.Checked = True
         Else
         End If
@@ -135,27 +135,27 @@ Partial Public Class EditDmvVykazDetail
         BCheckEditVoz2N10.Checked = False
         BCheckEditVoz2N20.Checked = False
 
-        If EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Len15 Then
+        If EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie15 Then
             BCheckEditVoz2L15.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Len20 Then
+        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie20 Then
             BCheckEditVoz2L20.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Len25 Then
+        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie25 Then
             BCheckEditVoz2L25.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Handicap_10 Then
+        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10 Then
             BCheckEditVoz2N10.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Handicap_20 Then
+        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20 Then
             BCheckEditVoz2N20.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Mot10 Then
+        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie10 Then
             BCheckEditVoz2M10.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Mot20 Then
+        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie20 Then
             BCheckEditVoz2M20.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Mot30 Then
+        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie30 Then
             BCheckEditVoz2M30.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Mot40 Then
+        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie40 Then
             BCheckEditVoz2M40.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Mot50 Then
+        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie50 Then
             BCheckEditVoz2M50.Checked = True
-        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Sk60 Then
+        ElseIf EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.O4_zníženie60 Then
             BCheckEditVoz12O60.Checked = True
         Else
         End If
@@ -200,54 +200,54 @@ Partial Public Class EditDmvVykazDetail
         ' every per-line box. If several boxes are ticked, the first match in this order wins. If
         ' none is ticked, the category is saved as Ziaden.
         If BCheckEditVoz12O60.Checked Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Sk60
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.O4_zníženie60
         ElseIf BCheckEditVoz1L15.Checked Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Len15
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie15
         ElseIf BCheckEditVoz1L20.Checked Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Len20
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie20
         ElseIf BCheckEditVoz1L25.Checked Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Len25
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie25
         ElseIf BCheckEditVoz1N10.Checked Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Handicap_10
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10
         ElseIf BCheckEditVoz1N20.Checked Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Handicap_20
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20
         ElseIf BCheckEditVoz1M50.Checked Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Mot50
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie50
         ElseIf BCheckEditVoz1M40.Checked Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Mot40
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie40
         ElseIf BCheckEditVoz1M30.Checked Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Mot30
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie30
         ElseIf BCheckEditVoz1M20.Checked Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Mot20
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie20
         ElseIf BCheckEditVoz1M10.Checked Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Mot10
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie10
         Else
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Ziaden
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Žiadna
         End If
         If BCheckEditVoz12O60.Checked Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Sk60
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.O4_zníženie60
         ElseIf BCheckEditVoz2L15.Checked Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Len15
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie15
         ElseIf BCheckEditVoz2L20.Checked Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Len20
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie20
         ElseIf BCheckEditVoz2L25.Checked Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Len25
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie25
         ElseIf BCheckEditVoz2N10.Checked Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Handicap_10
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10
         ElseIf BCheckEditVoz2N20.Checked Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Handicap_20
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20
         ElseIf BCheckEditVoz2M50.Checked Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Mot50
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie50
         ElseIf BCheckEditVoz2M40.Checked Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Mot40
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie40
         ElseIf BCheckEditVoz2M30.Checked Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Mot30
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie30
         ElseIf BCheckEditVoz2M20.Checked Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Mot20
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie20
         ElseIf BCheckEditVoz2M10.Checked Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Mot10
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie10
         Else
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Ziaden
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Žiadna
         End If
     End Sub
 

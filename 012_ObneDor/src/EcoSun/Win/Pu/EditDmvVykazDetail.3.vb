@@ -17,46 +17,46 @@ Partial Public Class EditDmvVykazDetail
         If pocetMes >= 0 And pocetMes <= 36 Then
             rtn = "Zníženie o 50%."
             If jednaDva = 1 Then
-                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Znizene50
+                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie50
                 BCheckEditVoz1M50.Checked = True
             Else
-                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Znizene50
+                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie50
                 BCheckEditVoz2M50.Checked = True
             End If
         ElseIf pocetMes >= 37 And pocetMes <= 72 Then
             rtn = "Zníženie o 40%."
             If jednaDva = 1 Then
-                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Znizene40
+                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie40
                 BCheckEditVoz1M40.Checked = True
             Else
-                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Znizene40
+                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie40
                 BCheckEditVoz2M40.Checked = True
             End If
         ElseIf pocetMes >= 73 And pocetMes <= 108 Then
             rtn = "Zníženie o 30%."
             If jednaDva = 1 Then
-                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Znizene30
+                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie30
                 BCheckEditVoz1M30.Checked = True
             Else
-                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Znizene30
+                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie30
                 BCheckEditVoz2M30.Checked = True
             End If
         ElseIf pocetMes >= 109 And pocetMes <= 144 Then
             rtn = "Zníženie o 20%."
             If jednaDva = 1 Then
-                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Znizene20
+                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie20
                 BCheckEditVoz1M20.Checked = True
             Else
-                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Znizene20
+                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie20
                 BCheckEditVoz2M20.Checked = True
             End If
         ElseIf pocetMes >= 145 And pocetMes <= 156 Then
             rtn = "Zníženie o 10%."
             If jednaDva = 1 Then
-                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Znizene10
+                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie10
                 BCheckEditVoz1M10.Checked = True
             Else
-                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Znizene10
+                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie10
                 BCheckEditVoz2M10.Checked = True
             End If
         Else
@@ -81,28 +81,28 @@ Partial Public Class EditDmvVykazDetail
         If pocetMes >= 0 And pocetMes <= 36 Then
             rtn = "Zníženie o 25%."
             If jednaDva = 1 Then
-                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Znizene25
+                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie25
                 BCheckEditVoz1L25.Checked = True
             Else
-                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Znizene25
+                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie25
                 BCheckEditVoz2L25.Checked = True
             End If
         ElseIf pocetMes >= 37 And pocetMes <= 72 Then
             rtn = "Zníženie o 20%."
             If jednaDva = 1 Then
-                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.ZnizeneL20
+                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie20
                 BCheckEditVoz1L20.Checked = True
             Else
-                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.ZnizeneL20
+                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie20
                 BCheckEditVoz2L20.Checked = True
             End If
         ElseIf pocetMes >= 73 And pocetMes <= 108 Then
             rtn = "Zníženie o 15%."
             If jednaDva = 1 Then
-                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Znizene15
+                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie15
                 BCheckEditVoz1L15.Checked = True
             Else
-                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Znizene15
+                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie15
                 BCheckEditVoz2L15.Checked = True
             End If
         ElseIf pocetMes >= 109 And pocetMes <= 144 Then
@@ -118,10 +118,10 @@ Partial Public Class EditDmvVykazDetail
             ' From here on the rate goes up instead of down.
             rtn = "Zvýšenie o 10%."
             If jednaDva = 1 Then
-                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Navysena10
+                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10
                 BCheckEditVoz1N10.Checked = True
             Else
-                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Navysena10
+                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10
                 BCheckEditVoz2N10.Checked = True
             End If
         Else
@@ -129,10 +129,10 @@ Partial Public Class EditDmvVykazDetail
             ' gets the 20% surcharge, not a reduction.
             rtn = "Zvýšenie o 20%."
             If jednaDva = 1 Then
-                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Navysena20
+                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20
                 BCheckEditVoz1N20.Checked = True
             Else
-                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Navysena20
+                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20
                 BCheckEditVoz2N20.Checked = True
             End If
         End If

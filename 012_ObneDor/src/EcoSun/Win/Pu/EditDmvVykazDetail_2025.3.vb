@@ -53,7 +53,7 @@ Partial Public Class EditDmvVykazDetail_2025
             If EditDetail.Vozidlo.TypHnacichNaprav = eDmvTypHnacichNaprav.VzduchovéPruženie Then
                 BCheckEditVzduchPruzenie.Checked = True
             End If
-            If EditDetail.Vozidlo.TypHnacichNaprav = eDmvTypHnacichNaprav.INE_PRUZENIE Then BCheckEditInePruzenie.Checked = True
+            If EditDetail.Vozidlo.TypHnacichNaprav = eDmvTypHnacichNaprav.InýSystémPruženia Then BCheckEditInePruzenie.Checked = True
 
             ' Both the passenger and the freight tractor types check the same tractor box.
             If EditDetail.Vozidlo.DruhKaroserie = eDmvDruhKaroserie.TAHAC_OSOBNY Or EditDetail.Vozidlo.DruhKaroserie = eDmvDruhKaroserie.TAHAC_NAKLADNY Then BCheckEditTahac.Checked = True
@@ -150,11 +150,11 @@ Partial Public Class EditDmvVykazDetail_2025
 
         ' Only the categories tested here are restored to a box. Any other stored first-period
         ' category leaves every first-period box clear.
-        If EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_N10 Then BCheckEditVoz1M10.Checked = True
-        If EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_N20 Then BCheckEditVoz1M20.Checked = True
-        If EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_N30 Then BCheckEditVoz1M30.Checked = True
-        If EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_N40 Then BCheckEditVoz1M40.Checked = True
-        If EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_N50 Then BCheckEditVoz1M50.Checked = True
+        If EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10 Then BCheckEditVoz1M10.Checked = True
+        If EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20 Then BCheckEditVoz1M20.Checked = True
+        If EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie30 Then BCheckEditVoz1M30.Checked = True
+        If EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie40 Then BCheckEditVoz1M40.Checked = True
+        If EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie50 Then BCheckEditVoz1M50.Checked = True
 
         BCheckEditVoz12O60.Checked = False
         BCheckEditVoz2L15.Checked = False
@@ -172,11 +172,11 @@ Partial Public Class EditDmvVykazDetail_2025
 
         ' Only the categories tested here are restored to a box. Any other stored second-period
         ' category leaves every second-period box clear.
-        If EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_N10 Then BCheckEditVoz2M10.Checked = True
-        If EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_N20 Then BCheckEditVoz2M20.Checked = True
-        If EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_N30 Then BCheckEditVoz2M30.Checked = True
-        If EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_N40 Then BCheckEditVoz2M40.Checked = True
-        If EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_N50 Then BCheckEditVoz2M50.Checked = True
+        If EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10 Then BCheckEditVoz2M10.Checked = True
+        If EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20 Then BCheckEditVoz2M20.Checked = True
+        If EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie30 Then BCheckEditVoz2M30.Checked = True
+        If EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie40 Then BCheckEditVoz2M40.Checked = True
+        If EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie50 Then BCheckEditVoz2M50.Checked = True
 
         InitPanels()
     End Sub
@@ -196,7 +196,7 @@ Partial Public Class EditDmvVykazDetail_2025
 
     Private Sub BCalcEditMinRok_ButtonClick(sender As Object, e As ButtonPressedEventArgs)
         If e.Button.Tag = "HK" Then
-            Dim minulyRok As tSkrRok
+            Dim minulyRok As tUctovnyRok
             minulyRok = DataSpolfunEcoSun.MinulyRok(EditUnitOfWork)
 
             ' Without a previous year, no application data can be built for it, so the handler
@@ -224,54 +224,54 @@ Partial Public Class EditDmvVykazDetail_2025
         ' The O60 box is shared by both periods. When it is checked, both periods get O60 and
         ' every other box is ignored.
         If BCheckEditVoz12O60.Checked = True Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_O60
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.O4_zníženie60
         ElseIf BCheckEditVoz1L15.Checked = True Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_L15
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie15
         ElseIf BCheckEditVoz1L20.Checked = True Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_L20
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie20
         ElseIf BCheckEditVoz1L25.Checked = True Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_L25
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie25
         ElseIf (BCheckEditVoz1N10.Checked = True) Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_N10
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10
         ElseIf (BCheckEditVoz1N20.Checked = True) Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_N20
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20
         ElseIf (BCheckEditVoz1M50.Checked = True) Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M50
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie50
         ElseIf (BCheckEditVoz1M40.Checked = True) Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M40
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie40
         ElseIf (BCheckEditVoz1M30.Checked = True) Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M30
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie30
         ElseIf (BCheckEditVoz1M20.Checked = True) Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M20
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie20
         ElseIf (BCheckEditVoz1M10.Checked = True) Then
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M10
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie10
         Else
-            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.ZIADNE
+            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Žiadna
         End If
         If BCheckEditVoz12O60.Checked = True Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_O60
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.O4_zníženie60
         ElseIf BCheckEditVoz2L15.Checked = True Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_L15
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie15
         ElseIf BCheckEditVoz2L20.Checked = True Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_L20
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie20
         ElseIf BCheckEditVoz2L25.Checked = True Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_L25
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie25
         ElseIf (BCheckEditVoz2N10.Checked = True) Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_N10
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10
         ElseIf (BCheckEditVoz2N20.Checked = True) Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_N20
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20
         ElseIf (BCheckEditVoz2M50.Checked = True) Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M50
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie50
         ElseIf (BCheckEditVoz2M40.Checked = True) Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M40
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie40
         ElseIf (BCheckEditVoz2M30.Checked = True) Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M30
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie30
         ElseIf (BCheckEditVoz2M20.Checked = True) Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M20
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie20
         ElseIf (BCheckEditVoz2M10.Checked = True) Then
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M10
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie10
         Else
-            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.ZIADNE
+            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Žiadna
         End If
 
         Return
@@ -345,52 +345,52 @@ Partial Public Class EditDmvVykazDetail_2025
         If pocetMes >= 0 And pocetMes <= 36 Then
             text = "Zníženie o 50%."
             If jednaDva = 1 Then
-                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M50
+                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie50
                 ' Only the matching box is checked here, and boxes checked earlier are left as
                 ' they are.
                 BCheckEditVoz1M50.Checked = True
             Else
-                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M50
+                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie50
                 BCheckEditVoz2M50.Checked = True
             End If
         Else
             If pocetMes >= 37 And pocetMes <= 72 Then
                 text = "Zníženie o 40%."
                 If jednaDva = 1 Then
-                    EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M40
+                    EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie40
                     BCheckEditVoz1M40.Checked = True
                 Else
-                    EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M40
+                    EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie40
                     BCheckEditVoz2M40.Checked = True
                 End If
             Else
                 If pocetMes >= 73 And pocetMes <= 108 Then
                     text = "Zníženie o 30%."
                     If jednaDva = 1 Then
-                        EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M30
+                        EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie30
                         BCheckEditVoz1M30.Checked = True
                     Else
-                        EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M30
+                        EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie30
                         BCheckEditVoz2M30.Checked = True
                     End If
                 Else
                     If pocetMes >= 109 And pocetMes <= 144 Then
                         text = "Zníženie o 20%."
                         If jednaDva = 1 Then
-                            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M20
+                            EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie20
                             BCheckEditVoz1M20.Checked = True
                         Else
-                            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M20
+                            EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie20
                             BCheckEditVoz2M20.Checked = True
                         End If
                     Else
                         If pocetMes >= 145 And pocetMes <= 156 Then
                             text = "Zníženie o 10%."
                             If jednaDva = 1 Then
-                                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M10
+                                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie10
                                 BCheckEditVoz1M10.Checked = True
                             Else
-                                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SADZBA_PRE_KATEGORIU_M10
+                                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie10
                                 BCheckEditVoz2M10.Checked = True
                             End If
                         Else
@@ -398,9 +398,9 @@ Partial Public Class EditDmvVykazDetail_2025
                             ' ZIADNE and checks no box.
                             text = "Základná sadzba."
                             If jednaDva = 1 Then
-                                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.ZIADNE
+                                EditDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.Žiadna
                             Else
-                                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.ZIADNE
+                                EditDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.Žiadna
                             End If
                         End If
                     End If

@@ -14,30 +14,30 @@ Partial Public Class EditDmvVykazDetail_2025
         If pocetMes >= 0 And pocetMes <= 36 Then
             KategoriaVek = "Zníženie o 25%."
             If jednaDva = 1 Then
-                Me.EditDetail.PercentoPreKategoriu1 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.ZnizenieT1
+                Me.EditDetail.PercentoPreKategoriu1 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.L_M_zníženie25
                 Me.BCheckEditVoz1L25.Checked = True
             Else
-                Me.EditDetail.PercentoPreKategoriu2 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.ZnizenieT1
+                Me.EditDetail.PercentoPreKategoriu2 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.L_M_zníženie25
                 Me.BCheckEditVoz2L25.Checked = True
             End If
 
         ElseIf pocetMes >= 37 And pocetMes <= 72 Then
             KategoriaVek = "Zníženie o 20%."
             If jednaDva = 1 Then
-                Me.EditDetail.PercentoPreKategoriu1 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.ZnizenieT2
+                Me.EditDetail.PercentoPreKategoriu1 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.L_M_zníženie20
                 Me.BCheckEditVoz1L20.Checked = True
             Else
-                Me.EditDetail.PercentoPreKategoriu2 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.ZnizenieT2
+                Me.EditDetail.PercentoPreKategoriu2 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.L_M_zníženie20
                 Me.BCheckEditVoz2L20.Checked = True
             End If
 
         ElseIf pocetMes >= 73 And pocetMes <= 108 Then
             KategoriaVek = "Zníženie o 15%."
             If jednaDva = 1 Then
-                Me.EditDetail.PercentoPreKategoriu1 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.ZnizenieT3
+                Me.EditDetail.PercentoPreKategoriu1 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.L_M_zníženie15
                 Me.BCheckEditVoz1L15.Checked = True
             Else
-                Me.EditDetail.PercentoPreKategoriu2 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.ZnizenieT3
+                Me.EditDetail.PercentoPreKategoriu2 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.L_M_zníženie15
                 Me.BCheckEditVoz2L15.Checked = True
             End If
 
@@ -45,28 +45,28 @@ Partial Public Class EditDmvVykazDetail_2025
             ' The base rate has no checkbox on this form, so only the enum value is stored.
             KategoriaVek = "Základná sadzba."
             If jednaDva = 1 Then
-                Me.EditDetail.PercentoPreKategoriu1 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.Zakladna
+                Me.EditDetail.PercentoPreKategoriu1 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.Zakladna_sadzba
             Else
-                Me.EditDetail.PercentoPreKategoriu2 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.Zakladna
+                Me.EditDetail.PercentoPreKategoriu2 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.Zakladna_sadzba
             End If
 
         ElseIf pocetMes >= 145 And pocetMes <= 156 Then
             KategoriaVek = "Zvýšenie o 10%."
             If jednaDva = 1 Then
-                Me.EditDetail.PercentoPreKategoriu1 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.ZvysenyT1
+                Me.EditDetail.PercentoPreKategoriu1 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10
                 Me.BCheckEditVoz1N10.Checked = True
             Else
-                Me.EditDetail.PercentoPreKategoriu2 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.ZvysenyT1
+                Me.EditDetail.PercentoPreKategoriu2 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10
                 Me.BCheckEditVoz2N10.Checked = True
             End If
 
         Else '157 mesiacov a viac, zvýšnie 20%
             KategoriaVek = "Zvýšenie o 20%."
             If jednaDva = 1 Then
-                Me.EditDetail.PercentoPreKategoriu1 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.ZvysenyT2
+                Me.EditDetail.PercentoPreKategoriu1 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20
                 Me.BCheckEditVoz1N20.Checked = True
             Else
-                Me.EditDetail.PercentoPreKategoriu2 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.ZvysenyT2
+                Me.EditDetail.PercentoPreKategoriu2 = EcoSun.Data.eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20
                 Me.BCheckEditVoz2N20.Checked = True
             End If
         End If

@@ -120,7 +120,7 @@ Namespace EcoSun.Win.Pu
             BCheckEditDruhDPopravne.Checked = False
             ' Any value other than Patny or Dodatocne shows as Opravne. Saving maps "none checked"
             ' back to Opravne, so the round trip keeps the value.
-            If EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Patny Then
+            If EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Daňové_priznanie Then
                 BCheckEditDruhDPpriznanie.Checked = True
             ElseIf EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Dodatočné_daňové_priznanie Then
                 BCheckEditDruhDPdodatocne.Checked = True
@@ -135,27 +135,27 @@ Namespace EcoSun.Win.Pu
             BCheckEditPodavaZastupca.Checked = False
             ' Any other value, including Nehodnotena, leaves all six boxes unchecked. Saving maps
             ' that state back to Nehodnotena.
-            If EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Dedic Then
+            If EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Dedič Then
                 BCheckEditPodavaDedic.Checked = True
-            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Likvidator Then
+            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Likvidátor Then
                 BCheckEditPodavaLikvidator.Checked = True
-            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Nastupca Then
+            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Právny_nástupca Then
                 BCheckEditPodavaNastupca.Checked = True
-            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Spravca Then
+            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Správca_v_konkurznom_konaní Then
                 BCheckEditPodavaSpravca.Checked = True
-            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Statutar Then
+            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Štatutárny_zástupca Then
                 BCheckEditPodavaStatutar.Checked = True
-            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Zastupca Then
+            ElseIf EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Zástupca Then
                 BCheckEditPodavaZastupca.Checked = True
             Else
             End If
             BCheckEditZiadamPreplatok.Checked = EditObjectVykaz.ZiadamPreplatok
             ' Each refund method checks exactly one box. Any other value clears both, which is
             ' saved back as Nehodnotena.
-            If EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.PostouPoukazkou Then
+            If EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.Poukazkou Then
                 BCheckEditPostPoukazka.Checked = True
                 BCheckEditNaUcet.Checked = False
-            ElseIf EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.NaBankovyUcet Then
+            ElseIf EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.Na_ucet Then
                 BCheckEditPostPoukazka.Checked = False
                 BCheckEditNaUcet.Checked = True
             Else
@@ -170,9 +170,9 @@ Namespace EcoSun.Win.Pu
                 BCheckEditB01FO.Checked = False
                 BCheckEditB01PO.Checked = False
                 BCheckEditB01ZO.Checked = False
-                If EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.FO Then
+                If EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.FyzickáOsoba Then
                     BCheckEditB01FO.Checked = True
-                ElseIf EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.PO Then
+                ElseIf EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.PrávnickáOsoba Then
                     BCheckEditB01PO.Checked = True
                 Else
                     BCheckEditB01ZO.Checked = True
@@ -231,15 +231,15 @@ Namespace EcoSun.Win.Pu
             ' The checkboxes are the only source of these enums on save. The final Else covers the
             ' "none checked" state in each group.
             If BCheckEditB01FO.Checked Then
-                EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.FO
+                EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.FyzickáOsoba
             ElseIf BCheckEditB01PO.Checked Then
-                EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.PO
+                EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.PrávnickáOsoba
             Else
-                EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.ZO
+                EditObjectVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.ZahraničnáOsobaNemáIČDPH
             End If
 
             If BCheckEditDruhDPpriznanie.Checked Then
-                EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Patny
+                EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Daňové_priznanie
             ElseIf BCheckEditDruhDPdodatocne.Checked Then
                 EditObjectVykaz.DruhPriznania = eDmvDruhPriznania.Dodatočné_daňové_priznanie
             Else
@@ -247,27 +247,27 @@ Namespace EcoSun.Win.Pu
             End If
 
             If BCheckEditPodavaDedic.Checked Then
-                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Dedic
+                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Dedič
             ElseIf BCheckEditPodavaLikvidator.Checked Then
-                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Likvidator
+                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Likvidátor
             ElseIf BCheckEditPodavaNastupca.Checked Then
-                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Nastupca
+                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Právny_nástupca
             ElseIf BCheckEditPodavaSpravca.Checked Then
-                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Spravca
+                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Správca_v_konkurznom_konaní
             ElseIf BCheckEditPodavaStatutar.Checked Then
-                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Statutar
+                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Štatutárny_zástupca
             ElseIf BCheckEditPodavaZastupca.Checked Then
-                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Zastupca
+                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Zástupca
             Else
-                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Nehodnotena
+                EditObjectVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Nikto
             End If
 
             If BCheckEditPostPoukazka.Checked Then
-                EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.PostouPoukazkou
+                EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.Poukazkou
             ElseIf BCheckEditNaUcet.Checked Then
-                EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.NaBankovyUcet
+                EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.Na_ucet
             Else
-                EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.Nehodnotena
+                EditObjectVykaz.VrateniePreplatku = eDmvVrateniePreplatku.NeziadamPreplatok
             End If
 
             ' Vehicles are copied into the return only on the first save of a new record. Later
@@ -370,7 +370,7 @@ Namespace EcoSun.Win.Pu
                     End If
                 End If
 
-            ElseIf lAktualnyZamestnavatel.PravnySubjekt = EnumPravnySubjekt.PravnickaOsoba Then
+            ElseIf lAktualnyZamestnavatel.PravnySubjekt = EnumPravnySubjekt.Právnický Then
                 BCheckEditB01FO.Checked = False
                 BCheckEditB01PO.Checked = True
                 BCheckEditB01ZO.Checked = False

@@ -95,9 +95,9 @@ Public Class ExportToXmlDmv
         ' Exactly one of fo, po and zahranicna is 1, chosen by FyzickaPravnicka; any other enum
         ' value leaves all three at 0. The same one-of-several pattern is used for typDP,
         ' ObdobiePar9, typZastupcu and sposobPlatby.
-        PridajVystupRiadok(pVystup, "fo", If(lOssVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.Fyzicka, "1", "0"), 2)
-        PridajVystupRiadok(pVystup, "po", If(lOssVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.Pravnicka, "1", "0"), 2)
-        PridajVystupRiadok(pVystup, "zahranicna", If(lOssVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.Zahranicna, "1", "0"), 2)
+        PridajVystupRiadok(pVystup, "fo", If(lOssVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.FyzickáOsoba, "1", "0"), 2)
+        PridajVystupRiadok(pVystup, "po", If(lOssVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.PrávnickáOsoba, "1", "0"), 2)
+        PridajVystupRiadok(pVystup, "zahranicna", If(lOssVykaz.FyzickaPravnicka = eDmvFyzickaPravnicka.ZahraničnáOsobaNemáIČDPH, "1", "0"), 2)
         PridajVystupRiadok(pVystup, "dic", lOssVykaz.DicRodneCislo, 2)
         ' A Date equal to Nothing is DateTime.MinValue, so an unset date is written as an empty
         ' element instead of 01.01.0001.
@@ -115,13 +115,13 @@ Public Class ExportToXmlDmv
         pVystup.WriteLine(String.Format("{0}{1}</zdanovacieObdobie>", vbTab, vbTab))
 
         pVystup.WriteLine(String.Format("{0}{1}<ObdobiePar9>", vbTab, vbTab))
-        PridajVystupRiadok(pVystup, "ods1", If(lOssVykaz.Paragraf9 = eDmvParagraf9.Section9para1, "1", "0"), 3)
-        PridajVystupRiadok(pVystup, "ods3", If(lOssVykaz.Paragraf9 = eDmvParagraf9.Section9para3, "1", "0"), 3)
-        PridajVystupRiadok(pVystup, "ods4", If(lOssVykaz.Paragraf9 = eDmvParagraf9.Section9para4, "1", "0"), 3)
-        PridajVystupRiadok(pVystup, "ods5", If(lOssVykaz.Paragraf9 = eDmvParagraf9.Section9para5, "1", "0"), 3)
-        PridajVystupRiadok(pVystup, "ods6", If(lOssVykaz.Paragraf9 = eDmvParagraf9.Section9para6, "1", "0"), 3)
+        PridajVystupRiadok(pVystup, "ods1", If(lOssVykaz.Paragraf9 = eDmvParagraf9.Odstavec1, "1", "0"), 3)
+        PridajVystupRiadok(pVystup, "ods3", If(lOssVykaz.Paragraf9 = eDmvParagraf9.Odstavec3, "1", "0"), 3)
+        PridajVystupRiadok(pVystup, "ods4", If(lOssVykaz.Paragraf9 = eDmvParagraf9.Odstavec4, "1", "0"), 3)
+        PridajVystupRiadok(pVystup, "ods5", If(lOssVykaz.Paragraf9 = eDmvParagraf9.Odstavec5, "1", "0"), 3)
+        PridajVystupRiadok(pVystup, "ods6", If(lOssVykaz.Paragraf9 = eDmvParagraf9.Odstavec6, "1", "0"), 3)
         ' ods7 is driven by the National value, not by a value named for paragraph 7.
-        PridajVystupRiadok(pVystup, "ods7", If(lOssVykaz.Paragraf9 = eDmvParagraf9.National, "1", "0"), 3)
+        PridajVystupRiadok(pVystup, "ods7", If(lOssVykaz.Paragraf9 = eDmvParagraf9.Odstavec7, "1", "0"), 3)
         pVystup.WriteLine(String.Format("{0}{1}</ObdobiePar9>", vbTab, vbTab))
 
         PridajVystupRiadok(pVystup, "foPriezvisko", lOssVykaz.FoPriezvisko, 2)
@@ -155,12 +155,12 @@ Public Class ExportToXmlDmv
         pVystup.WriteLine(String.Format("{0}{1}</adresaOrganizacnejZlozky>", vbTab, vbTab))
 
         pVystup.WriteLine(String.Format("{0}{1}<typZastupcu>", vbTab, vbTab))
-        PridajVystupRiadok(pVystup, "typZastupca", If(lOssVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Zastupca, "1", "0"), 3)
-        PridajVystupRiadok(pVystup, "dedic", If(lOssVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Dedic, "1", "0"), 3)
-        PridajVystupRiadok(pVystup, "spravcaVkonkurznomKonani", If(lOssVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.SpravcaVkonkurznomKonani, "1", "0"), 3)
-        PridajVystupRiadok(pVystup, "likvidator", If(lOssVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Likvidator, "1", "0"), 3)
-        PridajVystupRiadok(pVystup, "statutarnyZastupcaPO", If(lOssVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.StatutarnyZastupca, "1", "0"), 3)
-        PridajVystupRiadok(pVystup, "pravnyNastupca", If(lOssVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.PravnyNastupca, "1", "0"), 3)
+        PridajVystupRiadok(pVystup, "typZastupca", If(lOssVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Zástupca, "1", "0"), 3)
+        PridajVystupRiadok(pVystup, "dedic", If(lOssVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Dedič, "1", "0"), 3)
+        PridajVystupRiadok(pVystup, "spravcaVkonkurznomKonani", If(lOssVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Správca_v_konkurznom_konaní, "1", "0"), 3)
+        PridajVystupRiadok(pVystup, "likvidator", If(lOssVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Likvidátor, "1", "0"), 3)
+        PridajVystupRiadok(pVystup, "statutarnyZastupcaPO", If(lOssVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Štatutárny_zástupca, "1", "0"), 3)
+        PridajVystupRiadok(pVystup, "pravnyNastupca", If(lOssVykaz.PodavajucaOsoba = eDmvPodavajucaOsoba.Právny_nástupca, "1", "0"), 3)
         pVystup.WriteLine(String.Format("{0}{1}</typZastupcu>", vbTab, vbTab))
 
         pVystup.WriteLine(String.Format("{0}{1}<zastupca>", vbTab, vbTab))
@@ -212,7 +212,7 @@ Public Class ExportToXmlDmv
 
         pVystup.WriteLine(String.Format("{0}{1}{2}<sposobPlatby>", vbTab, vbTab, vbTab))
         PridajVystupRiadok(pVystup, "poukazka", If(lOssVykaz.VrateniePreplatku = eDmvVrateniePreplatku.Poukazkou, "1", "0"), 4)
-        PridajVystupRiadok(pVystup, "ucet", If(lOssVykaz.VrateniePreplatku = eDmvVrateniePreplatku.NaUcet, "1", "0"), 4)
+        PridajVystupRiadok(pVystup, "ucet", If(lOssVykaz.VrateniePreplatku = eDmvVrateniePreplatku.Na_ucet, "1", "0"), 4)
         pVystup.WriteLine(String.Format("{0}{1}{2}</sposobPlatby>", vbTab, vbTab, vbTab))
 
         pVystup.WriteLine(String.Format("{0}{1}{2}<bankovyUcet>", vbTab, vbTab, vbTab))
@@ -221,11 +221,11 @@ Public Class ExportToXmlDmv
         ' Otherwise the elements are still present but empty. The 2025 layout carries only IBAN;
         ' the older one carries account number, bank code and IBAN.
         If lOssVykaz.Rok = 2025 Then
-            PridajVystupRiadok(pVystup, "IBAN", If(lOssVykaz.ZiadamPreplatok And lOssVykaz.VrateniePreplatku = eDmvVrateniePreplatku.NaUcet, lOssVykaz.BankaIban, ""), 4)
+            PridajVystupRiadok(pVystup, "IBAN", If(lOssVykaz.ZiadamPreplatok And lOssVykaz.VrateniePreplatku = eDmvVrateniePreplatku.Na_ucet, lOssVykaz.BankaIban, ""), 4)
         Else
-            PridajVystupRiadok(pVystup, "cisloUctu", If(lOssVykaz.ZiadamPreplatok And lOssVykaz.VrateniePreplatku = eDmvVrateniePreplatku.NaUcet, lOssVykaz.BankaUcet, ""), 4)
-            PridajVystupRiadok(pVystup, "kodBanky", If(lOssVykaz.ZiadamPreplatok And lOssVykaz.VrateniePreplatku = eDmvVrateniePreplatku.NaUcet, lOssVykaz.BankaKod, ""), 4)
-            PridajVystupRiadok(pVystup, "IBAN", If(lOssVykaz.ZiadamPreplatok And lOssVykaz.VrateniePreplatku = eDmvVrateniePreplatku.NaUcet, lOssVykaz.BankaIban, ""), 4)
+            PridajVystupRiadok(pVystup, "cisloUctu", If(lOssVykaz.ZiadamPreplatok And lOssVykaz.VrateniePreplatku = eDmvVrateniePreplatku.Na_ucet, lOssVykaz.BankaUcet, ""), 4)
+            PridajVystupRiadok(pVystup, "kodBanky", If(lOssVykaz.ZiadamPreplatok And lOssVykaz.VrateniePreplatku = eDmvVrateniePreplatku.Na_ucet, lOssVykaz.BankaKod, ""), 4)
+            PridajVystupRiadok(pVystup, "IBAN", If(lOssVykaz.ZiadamPreplatok And lOssVykaz.VrateniePreplatku = eDmvVrateniePreplatku.Na_ucet, lOssVykaz.BankaIban, ""), 4)
 
         End If
 
@@ -352,9 +352,9 @@ Public Class ExportToXmlDmv
         PridajVystupRiadok(Vystup, "r02zaniku", If(VozDetail.DatumZanikuDanovejPovinnosti <> Nothing, VozDetail.DatumZanikuDanovejPovinnosti.ToString("dd.MM.yyyy"), ""), 4)
 
         Select Case VozDetail.Vozidlo.DmvKategoria
-            Case eDmvKategoria.L_moped : PridajVystupRiadok(Vystup, "r03", "L", 4)
-            Case eDmvKategoria.L1e_motocykel : PridajVystupRiadok(Vystup, "r03", "L1e", 4)
-            Case eDmvKategoria.L2e_triktolka : PridajVystupRiadok(Vystup, "r03", "L2e", 4)
+            Case eDmvKategoria.L : PridajVystupRiadok(Vystup, "r03", "L", 4)
+            Case eDmvKategoria.L1e : PridajVystupRiadok(Vystup, "r03", "L1e", 4)
+            Case eDmvKategoria.L2e : PridajVystupRiadok(Vystup, "r03", "L2e", 4)
             Case eDmvKategoria.L3e : PridajVystupRiadok(Vystup, "r03", "L3e", 4)
             Case eDmvKategoria.L4e : PridajVystupRiadok(Vystup, "r03", "L4e", 4)
             Case eDmvKategoria.L5e : PridajVystupRiadok(Vystup, "r03", "L5e", 4)
@@ -388,8 +388,8 @@ Public Class ExportToXmlDmv
         Else
             ' M1 and L categories report engine volume with one decimal, so 1598 becomes "1598.0".
             ' All other categories report power, weight and axle count.
-            If VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.M1 Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L_moped Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L1e_motocykel Or
-                VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L2e_triktolka Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L3e Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L4e Or
+            If VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.M1 Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L1e Or
+                VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L2e Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L3e Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L4e Or
                 VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L5e Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L6e Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L7e Then
                 PridajVystupRiadok(Vystup, "r06", VozDetail.Vozidlo.VozidloObjemMotora.ToString("0.0").ChrTran(",", "."), 4)
                 PridajVystupRiadok(Vystup, "r07", "", 4)
@@ -404,20 +404,20 @@ Public Class ExportToXmlDmv
         End If
 
         Select Case VozDetail.Vozidlo.DmvDanovnikPar3
-            Case eDmvParagraf3dan.Section3ods1 : PridajVystupRiadok(Vystup, "r10pism", "a", 4)
-            Case eDmvParagraf3dan.Section3ods2 : PridajVystupRiadok(Vystup, "r10pism", "b", 4)
-            Case eDmvParagraf3dan.Section3ods3 : PridajVystupRiadok(Vystup, "r10pism", "c", 4)
-            Case eDmvParagraf3dan.Section3ods4 : PridajVystupRiadok(Vystup, "r10pism", "d", 4)
-            Case eDmvParagraf3dan.Section3ods5 : PridajVystupRiadok(Vystup, "r10pism", "e", 4)
+            Case eDmvParagraf3dan.A : PridajVystupRiadok(Vystup, "r10pism", "a", 4)
+            Case eDmvParagraf3dan.B : PridajVystupRiadok(Vystup, "r10pism", "b", 4)
+            Case eDmvParagraf3dan.C : PridajVystupRiadok(Vystup, "r10pism", "c", 4)
+            Case eDmvParagraf3dan.D : PridajVystupRiadok(Vystup, "r10pism", "d", 4)
+            Case eDmvParagraf3dan.E : PridajVystupRiadok(Vystup, "r10pism", "e", 4)
             ' Values not listed fall back to letter a.
             Case Else : PridajVystupRiadok(Vystup, "r10pism", "a", 4)
         End Select
 
         Select Case VozDetail.Vozidlo.DmvOslobodeniePar4
-            Case eDmvParagraf4oslob.nie : PridajVystupRiadok(Vystup, "r11pism", "", 4) 'nie je oslobodeny
-            Case eDmvParagraf4oslob.Section4ods1b : PridajVystupRiadok(Vystup, "r11pism", "b", 4)
-            Case eDmvParagraf4oslob.Section4ods1c : PridajVystupRiadok(Vystup, "r11pism", "c", 4)
-            Case eDmvParagraf4oslob.Section4ods1d : PridajVystupRiadok(Vystup, "r11pism", "d", 4)
+            Case eDmvParagraf4oslob.Žiadny : PridajVystupRiadok(Vystup, "r11pism", "", 4) 'nie je oslobodeny
+            Case eDmvParagraf4oslob.B : PridajVystupRiadok(Vystup, "r11pism", "b", 4)
+            Case eDmvParagraf4oslob.C : PridajVystupRiadok(Vystup, "r11pism", "c", 4)
+            Case eDmvParagraf4oslob.D : PridajVystupRiadok(Vystup, "r11pism", "d", 4)
             ' The nie value and any value not listed leave the letter empty.
             Case Else : PridajVystupRiadok(Vystup, "r11pism", "", 4)
         End Select
@@ -428,27 +428,27 @@ Public Class ExportToXmlDmv
         ' Each flag is 1 only when the single enum value of its column matches, so at most one
         ' flag per column is 1. Suffix 1 reads PercentoPreKategoriu1 and suffix 2 reads
         ' PercentoPreKategoriu2.
-        PridajVystupRiadok(Vystup, "r13znizenieSadzba1_25", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SenkeMinus25, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13znizenieSadzba1_20", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SenkeMinus20, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13znizenieSadzba1_15", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SenkeMinus15, "1", "0"), 4) 'asi predcasne
-        PridajVystupRiadok(Vystup, "r13znizenieSadzba2_25", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SenkeMinus25, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13znizenieSadzba2_20", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SenkeMinus20, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13znizenieSadzba2_15", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SenkeMinus15, "1", "0"), 4) 'asi predcasne
-        PridajVystupRiadok(Vystup, "r13znizenieMsadzba1_50", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.MotocykloveMinus50, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13znizenieMsadzba1_40", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.MotocykloveMinus40, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13znizenieMsadzba1_30", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.MotocykloveMinus30, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13znizenieMsadzba1_20", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.MotocykloveMinus20, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13znizenieMsadzba1_10", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.MotocykloveMinus10, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13znizenieMsadzba2_50", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.MotocykloveMinus50, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13znizenieMsadzba2_40", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.MotocykloveMinus40, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13znizenieMsadzba2_30", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.MotocykloveMinus30, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13znizenieMsadzba2_20", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.MotocykloveMinus20, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13znizenieMsadzba2_10", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.MotocykloveMinus10, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13znizenieOsadzba_60", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.OsobneMinus60, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13zvysenieSadzba1_10", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SenkePlus10, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13zvysenieSadzba1_20", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SenkePlus20, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13zvysenieSadzba2_10", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SenkePlus10, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r13zvysenieSadzba2_20", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SenkePlus20, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13znizenieSadzba1_25", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie25, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13znizenieSadzba1_20", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie20, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13znizenieSadzba1_15", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie15, "1", "0"), 4) 'asi predcasne
+        PridajVystupRiadok(Vystup, "r13znizenieSadzba2_25", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie25, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13znizenieSadzba2_20", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie20, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13znizenieSadzba2_15", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zníženie15, "1", "0"), 4) 'asi predcasne
+        PridajVystupRiadok(Vystup, "r13znizenieMsadzba1_50", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie50, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13znizenieMsadzba1_40", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie40, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13znizenieMsadzba1_30", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie30, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13znizenieMsadzba1_20", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie20, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13znizenieMsadzba1_10", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie10, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13znizenieMsadzba2_50", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie50, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13znizenieMsadzba2_40", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie40, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13znizenieMsadzba2_30", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie30, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13znizenieMsadzba2_20", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie20, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13znizenieMsadzba2_10", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.M_N_zníženie10, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13znizenieOsadzba_60", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.O4_zníženie60, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13zvysenieSadzba1_10", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13zvysenieSadzba1_20", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13zvysenieSadzba2_10", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r13zvysenieSadzba2_20", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20, "1", "0"), 4)
         PridajVystupRiadok(Vystup, "r14s1", VozDetail.RocnaSadzaUpravenaPercentom1.ToString("0.00").ChrTran(",", "."), 4)
         PridajVystupRiadok(Vystup, "r14s2", VozDetail.RocnaSadzaUpravenaPercentom2.ToString("0.00").ChrTran(",", "."), 4)
 
@@ -484,9 +484,9 @@ Public Class ExportToXmlDmv
         PridajVystupRiadok(Vystup, "r02zaniku", If(VozDetail.DatumZanikuDanovejPovinnosti <> Nothing, VozDetail.DatumZanikuDanovejPovinnosti.ToString("dd.MM.yyyy"), ""), 4)
 
         Select Case VozDetail.Vozidlo.DmvKategoria
-            Case eDmvKategoria.L_moped : PridajVystupRiadok(Vystup, "r03Kategoria", "L", 4)
-            Case eDmvKategoria.L1e_motocykel : PridajVystupRiadok(Vystup, "r03Kategoria", "L1e", 4)
-            Case eDmvKategoria.L2e_triktolka : PridajVystupRiadok(Vystup, "r03Kategoria", "L2e", 4)
+            Case eDmvKategoria.L : PridajVystupRiadok(Vystup, "r03Kategoria", "L", 4)
+            Case eDmvKategoria.L1e : PridajVystupRiadok(Vystup, "r03Kategoria", "L1e", 4)
+            Case eDmvKategoria.L2e : PridajVystupRiadok(Vystup, "r03Kategoria", "L2e", 4)
             Case eDmvKategoria.L3e : PridajVystupRiadok(Vystup, "r03Kategoria", "L3e", 4)
             Case eDmvKategoria.L4e : PridajVystupRiadok(Vystup, "r03Kategoria", "L4e", 4)
             Case eDmvKategoria.L5e : PridajVystupRiadok(Vystup, "r03Kategoria", "L5e", 4)
@@ -510,8 +510,8 @@ Public Class ExportToXmlDmv
         If VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.N3 Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.M3 Then
             PridajVystupRiadok(Vystup, "r04KodDruhuBA-BB", If(VozDetail.Vozidlo.DruhKaroserie = eDmvDruhKaroserie.BA Or VozDetail.Vozidlo.DruhKaroserie = eDmvDruhKaroserie.BB, "1", "0"), 4)
             PridajVystupRiadok(Vystup, "r04KodDruhuBC-BD", If(VozDetail.Vozidlo.DruhKaroserie = eDmvDruhKaroserie.BC Or VozDetail.Vozidlo.DruhKaroserie = eDmvDruhKaroserie.BD, "1", "0"), 4)
-            PridajVystupRiadok(Vystup, "r05VzduchovePruzenie", If(VozDetail.Vozidlo.TypHnacichNaprav = eDmvTypHnacichNaprav.Vzduch, "1", "0"), 4)
-            PridajVystupRiadok(Vystup, "r05IneSystemy", If(VozDetail.Vozidlo.TypHnacichNaprav = eDmvTypHnacichNaprav.IneSystemy, "1", "0"), 4)
+            PridajVystupRiadok(Vystup, "r05VzduchovePruzenie", If(VozDetail.Vozidlo.TypHnacichNaprav = eDmvTypHnacichNaprav.VzduchovéPruženie, "1", "0"), 4)
+            PridajVystupRiadok(Vystup, "r05IneSystemy", If(VozDetail.Vozidlo.TypHnacichNaprav = eDmvTypHnacichNaprav.InýSystémPruženia, "1", "0"), 4)
         Else
             PridajVystupRiadok(Vystup, "r04KodDruhuBA-BB", "", 4)
             PridajVystupRiadok(Vystup, "r04KodDruhuBC-BD", "", 4)
@@ -529,8 +529,8 @@ Public Class ExportToXmlDmv
             PridajVystupRiadok(Vystup, "r08-VykonMotora", If(VozDetail.Vozidlo.VozidloVykonMotora <> 0, VozDetail.Vozidlo.VozidloVykonMotora.ToString("0.00").ChrTran(",", "."), ""), 4)
             PridajVystupRiadok(Vystup, "r09Hmotnost", "", 4)
             PridajVystupRiadok(Vystup, "r10PocetNaprav", "", 4)
-        ElseIf VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.M1 Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L_moped Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L1e_motocykel Or
-                VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L2e_triktolka Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L3e Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L4e Or
+        ElseIf VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.M1 Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L1e Or
+                VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L2e Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L3e Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L4e Or
                 VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L5e Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L6e Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L7e Then
             PridajVystupRiadok(Vystup, "r07-ObjemValcov", VozDetail.Vozidlo.VozidloObjemMotora.ToString("0.0").ChrTran(",", "."), 4)
             PridajVystupRiadok(Vystup, "r08-VykonMotora", "", 4)
@@ -554,19 +554,19 @@ Public Class ExportToXmlDmv
         End If
 
         Select Case VozDetail.Vozidlo.DmvDanovnikPar3
-            Case eDmvParagraf3dan.Section3ods1 : PridajVystupRiadok(Vystup, "r11pism", "a", 4)
-            Case eDmvParagraf3dan.Section3ods2 : PridajVystupRiadok(Vystup, "r11pism", "b", 4)
-            Case eDmvParagraf3dan.Section3ods3 : PridajVystupRiadok(Vystup, "r11pism", "c", 4)
-            Case eDmvParagraf3dan.Section3ods4 : PridajVystupRiadok(Vystup, "r11pism", "d", 4)
-            Case eDmvParagraf3dan.Section3ods5 : PridajVystupRiadok(Vystup, "r11pism", "e", 4)
+            Case eDmvParagraf3dan.A : PridajVystupRiadok(Vystup, "r11pism", "a", 4)
+            Case eDmvParagraf3dan.B : PridajVystupRiadok(Vystup, "r11pism", "b", 4)
+            Case eDmvParagraf3dan.C : PridajVystupRiadok(Vystup, "r11pism", "c", 4)
+            Case eDmvParagraf3dan.D : PridajVystupRiadok(Vystup, "r11pism", "d", 4)
+            Case eDmvParagraf3dan.E : PridajVystupRiadok(Vystup, "r11pism", "e", 4)
             Case Else : PridajVystupRiadok(Vystup, "r11pism", "a", 4)
         End Select
 
         Select Case VozDetail.Vozidlo.DmvOslobodeniePar4
-            Case eDmvParagraf4oslob.nie : PridajVystupRiadok(Vystup, "r12pism", "", 4) 'nie je oslobodeny
-            Case eDmvParagraf4oslob.Section4ods1b : PridajVystupRiadok(Vystup, "r12pism", "b", 4)
-            Case eDmvParagraf4oslob.Section4ods1c : PridajVystupRiadok(Vystup, "r12pism", "c", 4)
-            Case eDmvParagraf4oslob.Section4ods1d : PridajVystupRiadok(Vystup, "r12pism", "d", 4)
+            Case eDmvParagraf4oslob.Žiadny : PridajVystupRiadok(Vystup, "r12pism", "", 4) 'nie je oslobodeny
+            Case eDmvParagraf4oslob.B : PridajVystupRiadok(Vystup, "r12pism", "b", 4)
+            Case eDmvParagraf4oslob.C : PridajVystupRiadok(Vystup, "r12pism", "c", 4)
+            Case eDmvParagraf4oslob.D : PridajVystupRiadok(Vystup, "r12pism", "d", 4)
             Case Else : PridajVystupRiadok(Vystup, "r12pism", "", 4)
         End Select
 
@@ -579,20 +579,20 @@ Public Class ExportToXmlDmv
         PridajVystupRiadok(Vystup, "r14zvysenieSadzby1_50", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SenkePlus50, "1", "0"), 4)
         PridajVystupRiadok(Vystup, "r14zvysenieSadzby1_40", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SenkePlus40, "1", "0"), 4)
         PridajVystupRiadok(Vystup, "r14zvysenieSadzby1_30", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SenkePlus30, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r14zvysenieSadzby1_20", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SenkePlus20, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r14zvysenieSadzby1_10", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.SenkePlus10, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r14zvysenieSadzby1_20", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r14zvysenieSadzby1_10", If(VozDetail.PercentoPreKategoriu1 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10, "1", "0"), 4)
         PridajVystupRiadok(Vystup, "r14zvysenieSadzby2_50", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SenkePlus50, "1", "0"), 4)
         PridajVystupRiadok(Vystup, "r14zvysenieSadzby2_40", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SenkePlus40, "1", "0"), 4)
         PridajVystupRiadok(Vystup, "r14zvysenieSadzby2_30", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SenkePlus30, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r14zvysenieSadzby2_20", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SenkePlus20, "1", "0"), 4)
-        PridajVystupRiadok(Vystup, "r14zvysenieSadzby2_10", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.SenkePlus10, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r14zvysenieSadzby2_20", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie20, "1", "0"), 4)
+        PridajVystupRiadok(Vystup, "r14zvysenieSadzby2_10", If(VozDetail.PercentoPreKategoriu2 = eDmvZmenaSadzbyPreKategoriu.L_M_zvýšenie10, "1", "0"), 4)
         PridajVystupRiadok(Vystup, "r15rocnaSadzba_1", If(VozDetail.Vozidlo.DmvOslobodeneCelyRok, "", VozDetail.RocnaSadzaUpravenaPercentom1.ToString("0.00").ChrTran(",", ".")), 4)
         PridajVystupRiadok(Vystup, "r15rocnaSadzba_2", If(VozDetail.Vozidlo.DmvOslobodeneCelyRok, "", VozDetail.RocnaSadzaUpravenaPercentom2.ToString("0.00").ChrTran(",", ".")), 4)
 
         ' Fuel flags are taken from the vehicle only for M1, N1 and L categories; for all others
         ' they are written as 0.
-        If VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.M1 Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.N1 Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L_moped Or
-            VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L1e_motocykel Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L2e_triktolka Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L3e Or
+        If VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.M1 Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.N1 Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L Or
+            VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L1e Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L2e Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L3e Or
             VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L4e Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L5e Or VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L6e Or
             VozDetail.Vozidlo.DmvKategoria = eDmvKategoria.L7e Then
             PridajVystupRiadok(Vystup, "r16hybrid", If(VozDetail.Vozidlo.VozidloHybridnyPohon, "1", "0"), 4)
