@@ -111,6 +111,29 @@ Public Enum eJUpohyb
     FO_Zakladny_fond_za_patricny_rok = 951
     FO_Socialny_fond_vyuziti_vo_vlastnej_rezii = 952
     FO_Socialny_fond_vyuziti_s_DPS = 953
+    ' s17g012k: 012 EditPohybCleneniePenaznyDennik's movement columns of another version (transfers between cash and
+    ' money units, other movements to receivables/liabilities, extraordinary items); no column here has their meaning
+    <Browsable(False)> _0_prevodKPokl = 954
+    <Browsable(False)> _0_prevodZPokl = 955
+    <Browsable(False)> _0_prevodNaInuPenaznuJ = 956
+    <Browsable(False)> _0_InyPohybKDaPoUcKz = 957
+    <Browsable(False)> _0_InyPohybKNeDaPoUcKz = 958
+    <Browsable(False)> _0_InyPohybKDaPoUcKzDuznik = 959
+    <Browsable(False)> _0_InyPohybKNeDaPoUcKzDuznik = 960
+    <Browsable(False)> _0_InyPohybZDaPoUcKz = 961
+    <Browsable(False)> _0_InyPohybZNeDaPoUcKz = 962
+    <Browsable(False)> _0_InyPohybKDaPoUcZaz = 963
+    <Browsable(False)> _0_InyPohybKNeDaPoUcZaz = 964
+    <Browsable(False)> _0_InyPohybKDaPoUcZam = 965
+    <Browsable(False)> _0_InyPohybKNeDaPoUcZam = 966
+    <Browsable(False)> _0_InyPohybZDaPoUcZaz = 967
+    <Browsable(False)> _0_InyPohybZNeDaPoUcZaz = 968
+    <Browsable(False)> _0_penaznyDennik_MimoriadnyVydaj1 = 969
+    <Browsable(False)> _0_penaznyDennik_MimoriadnyPrijem1 = 970
+    <Browsable(False)> _0_vydaj_darcekyLiecenieZamestnancov = 971
+    <Browsable(False)> _0_vydajKPouzitiu = 972
+    <Browsable(False)> _0_vydaj_platbaBezDPH = 973
+    <Browsable(False)> _0_vydajKPouzitiu2 = 974
 End Enum
 ''' <summary> Šírka účtovnej osnovy </summary>
 Public Enum eJUTypLicApp

@@ -23,6 +23,15 @@ Public Enum eJUprijmyVydavky
     <Browsable(False)> UvPrevodyUctovLStavu = 903
     <Browsable(False)> UvPoplatky = 904
     <Browsable(False)> UvMajetokDoUzZroj = 905
+    ' s17g012k: 012 EditPohybCleneniePenaznyDennik's kinds of another version (the kinds its movement columns offer); no kind
+    ' here has their meaning
+    <Browsable(False)> Intopokladnica = 906
+    <Browsable(False)> PrevodymMedzipokladn = 907
+    <Browsable(False)> KPokl = 908
+    <Browsable(False)> ZahrCudzomena = 909
+    <Browsable(False)> VydajPlatbaBezDPH = 910
+    <Browsable(False)> VydajPlatbaVratDaneZamestnancom = 911
+    <Browsable(False)> VydajHotovostPrevodMedziucty = 912
 End Enum
 
 ''' <summary>
