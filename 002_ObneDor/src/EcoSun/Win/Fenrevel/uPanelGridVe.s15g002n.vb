@@ -8,5 +8,11 @@ Namespace EcoSun.Win.Fenrevel
         ' s15g002n: the EDI line builder (VratTXT_LIN) calls the participant step through this delegate, without arguments.
         Private Delegate Sub DelegateUcastnik()
 
+        ' s17: the step VratTXT_LIN runs when a line's CustomField1 is the delivery-note number. No segment, field or list of
+        ' this export holds participants (TXT and REG write fixed texts, SUM leaves its deliveries field empty), so the step
+        ' has nothing to record.
+        Private Sub pridajUcastnika()
+        End Sub
+
     End Class
 End Namespace
