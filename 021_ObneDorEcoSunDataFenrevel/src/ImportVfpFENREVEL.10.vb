@@ -265,13 +265,13 @@ xx:
             lDNet.Saldo.TypDokladu = lDNet.Typ?.Kod
             ' Agenda is set only for these two movement types; any other leaves it as tSaldo
             ' initializes it.
-            If tpoh = MovementType._200_Predaj_v_SmarkKiosku Then
+            If tpoh = MovementType.VE Then
                 lDNet.Saldo.DatumSplatnosti = lDNet.DatumSplatnosti
-                lDNet.Saldo.Agenda = eSaldoAgenda.Odberatelske
+                lDNet.Saldo.Agenda = eSaldoAgenda.FaktúryVystavené
             End If
 
-            If tpoh = MovementType._100_Prijem_v_SmartKiosku Then
-                lDNet.Saldo.Agenda = eSaldoAgenda.Dodavatelske
+            If tpoh = MovementType.PE Then
+                lDNet.Saldo.Agenda = eSaldoAgenda.FaktúryPrijaté
             End If
 
             lDNet.Predpis = New tSaldoPol(luow)
@@ -293,7 +293,7 @@ xx:
         ' re-summed and left unchanged.
         If lDNet.Uhrady.Count = 0 Then
             lUhrada = New tSaldoPol(luow)
-            lUhrada.Typ = eSaldoPolTyp.Uhrada
+            lUhrada.Typ = eSaldoPolTyp.Úhrada
             lDNet.Saldo.Polozky.Add(lUhrada)
             lNovaUhrada = True
         Else
@@ -304,7 +304,7 @@ xx:
             lUhrada = lDNet.Uhrady(0)
         End If
 
-        lUhrada.FormaUhrady = eFormaUhrady.DobierkaNaDorucenie
+        lUhrada.FormaUhrady = eFormaUhrady.DOB
         lUhrada.ZauctUhr = True
         ' The payment always equals the full document total as cash on delivery. DokladNet must
         ' also be a tDokladFenrevelShop for the casts below.

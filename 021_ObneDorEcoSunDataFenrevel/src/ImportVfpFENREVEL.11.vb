@@ -76,7 +76,7 @@ Partial Public Class ImportVfpFENREVEL
             Dim oOranizacia = DajObjekt(Of tOrganizacia)(luow, lPrefCriteria, False, "", Nothing)
             If oOranizacia Is Nothing Then
                 ' Imports the missing partner group, then looks it up again.
-                DbfImportDodod(ImportModeDdod.SkupinaDodod, lZ_r1_Consta, Not String.IsNullOrEmpty(Rok))
+                DbfImportDodod(ImportModeDdod.OasisDododFullPovolene, lZ_r1_Consta, Not String.IsNullOrEmpty(Rok))
                 oOranizacia = DajObjekt(Of tOrganizacia)(luow, lPrefCriteria, False, "", Nothing)
             End If
             If Not oOranizacia Is Nothing Then
@@ -118,8 +118,8 @@ Partial Public Class ImportVfpFENREVEL
             oSaldo.Agenda = 1
             oSaldo.Typ = 1
         ElseIf tpoh = 100 Then
-            oSaldo.Agenda = eSaldoAgenda.CrVydaj
-            oSaldo.Typ = eTypNorritec.CrVydaj
+            oSaldo.Agenda = eSaldoAgenda.FaktúryPrijaté
+            oSaldo.Typ = eTypNorritec.Záväzky
 
         End If
 

@@ -328,22 +328,22 @@ Partial Public Class ImportVfpFENREVEL
         ' Categories with an empty name in the source are skipped. dokladNet must be a
         ' tDokladFenrevelShop, or the casts throw once a name is present.
         If (Not lVfpDoklad.pol1n.IsEmpty) Then
-            dokladNet.Kategoria1 = GetLtKategoriaDokladu(CType(dokladNet, tDokladFenrevelShop).Tpoh, eKategoriaDokladu.Pol1, lVfpDoklad.pol1n, uow)
+            dokladNet.Kategoria1 = GetLtKategoriaDokladu(CType(dokladNet, tDokladFenrevelShop).Tpoh, eKategoriaDokladu.Kat1, lVfpDoklad.pol1n, uow)
         End If
         If (Not lVfpDoklad.pol2n.IsEmpty) Then
-            dokladNet.Kategoria2 = GetLtKategoriaDokladu(CType(dokladNet, tDokladFenrevelShop).Tpoh, eKategoriaDokladu.Pol2, lVfpDoklad.pol2n, uow)
+            dokladNet.Kategoria2 = GetLtKategoriaDokladu(CType(dokladNet, tDokladFenrevelShop).Tpoh, eKategoriaDokladu.Kat2, lVfpDoklad.pol2n, uow)
         End If
         If (Not lVfpDoklad.pol3n.IsEmpty) Then
-            dokladNet.Kategoria3 = GetLtKategoriaDokladu(CType(dokladNet, tDokladFenrevelShop).Tpoh, eKategoriaDokladu.Pol3, lVfpDoklad.pol3n, uow)
+            dokladNet.Kategoria3 = GetLtKategoriaDokladu(CType(dokladNet, tDokladFenrevelShop).Tpoh, eKategoriaDokladu.Kat3, lVfpDoklad.pol3n, uow)
         End If
         If (Not lVfpDoklad.pol4n.IsEmpty) Then
-            dokladNet.Kategoria4 = GetLtKategoriaDokladu(CType(dokladNet, tDokladFenrevelShop).Tpoh, eKategoriaDokladu.Pol4, lVfpDoklad.pol4n, uow)
+            dokladNet.Kategoria4 = GetLtKategoriaDokladu(CType(dokladNet, tDokladFenrevelShop).Tpoh, eKategoriaDokladu.Kat4, lVfpDoklad.pol4n, uow)
         End If
         If (Not lVfpDoklad.pol5n.IsEmpty) Then
-            dokladNet.Kategoria5 = GetLtKategoriaDokladu(CType(dokladNet, tDokladFenrevelShop).Tpoh, eKategoriaDokladu.Pol5, lVfpDoklad.pol5n, uow)
+            dokladNet.Kategoria5 = GetLtKategoriaDokladu(CType(dokladNet, tDokladFenrevelShop).Tpoh, eKategoriaDokladu.Kat5, lVfpDoklad.pol5n, uow)
         End If
         If (Not lVfpDoklad.pol6n.IsEmpty) Then
-            dokladNet.Kategoria6 = GetLtKategoriaDokladu(CType(dokladNet, tDokladFenrevelShop).Tpoh, eKategoriaDokladu.Pol6, lVfpDoklad.pol6n, uow)
+            dokladNet.Kategoria6 = GetLtKategoriaDokladu(CType(dokladNet, tDokladFenrevelShop).Tpoh, eKategoriaDokladu.Kat6, lVfpDoklad.pol6n, uow)
         End If
 
         Return result
@@ -471,11 +471,11 @@ Partial Public Class ImportVfpFENREVEL
         End If
         ' Price-list items are read from the same order item files as orders, into tPolCPCD. Any
         ' type other than the customer cash price list is handled as the supplier one.
-        If letpoh = MovementType.CennikPokladnicny_Odberatelsky Then
+        If letpoh = MovementType.CP Then
             lImportHelper.TypImp = 1
             ImportDbf(FenrevelCestaSuborRoot, "Objd_p.dbf", GetType(tPolCPCD), lFilter, lImportHelper, luow, False, False)
         Else
-            letpoh = MovementType.CennikPokladnicny_Dodavatelsky
+            letpoh = MovementType.CD
             lImportHelper.TypImp = 2
             ImportDbf(FenrevelCestaSuborRoot, "Objv_p.dbf", GetType(tPolCPCD), lFilter, lImportHelper, luow, False, False)
         End If

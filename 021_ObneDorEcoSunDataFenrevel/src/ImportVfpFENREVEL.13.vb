@@ -33,9 +33,9 @@ Partial Public Class ImportVfpFENREVEL
         End If
         Dim tt As String = ""
         ' The file prefix follows the movement type. Any other type leaves the prefix empty.
-        If tpoh = MovementType.Pohľadávka Then
+        If tpoh = MovementType.VE Then
             tt = "pe"
-        ElseIf tpoh = MovementType.Záväzok Then
+        ElseIf tpoh = MovementType.PE Then
             tt = "ve"
         End If
         Dim pocet As Long = 0
@@ -166,7 +166,7 @@ Partial Public Class ImportVfpFENREVEL
         Dim karta As tKarta = Nothing
         Dim ZaheTlacit As Boolean = False
         ' The card is matched by catalogue number together with warehouse number.
-        karta = uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{tKarta.Fn_Katalog}.{tCharakKarta.Fn_Cislo} = ? And {tKarta.Fn_Sklad}.{tSklad.Fn_Cislo}=?",
+        karta = uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Cislo)} = ? And {NameOf(tKarta.Sklad)}.{NameOf(tSklad.Cislo)}=?",
                                                                   dbf.cmat, dbf.sklad))
         InfoText = String.Format("cmat  {0} sklad: {1}", dbf.cmat, dbf.sklad)
         If karta Is Nothing Then
@@ -174,7 +174,7 @@ Partial Public Class ImportVfpFENREVEL
             NenajdenyObjekt += 1
         Else
             'Stav
-            Dim lst As Boolean = karta.Katalog.Charakter <> eCharakterKarty.Služba
+            Dim lst As Boolean = karta.Katalog.Charakter <> eCharakterKarty.Sluzba
             If lst Then
                 If Not String.IsNullOrEmpty(dbf.obdnet) Then
                     ' obdnet is converted to Integer implicitly, so a non-numeric value throws.
@@ -229,12 +229,12 @@ Partial Public Class ImportVfpFENREVEL
         Dim typ As eTypNorritec
         ' Only these two import kinds set typ. Any other kind leaves the enum's default value in
         ' the lookup.
-        If importHelper.TypImp = ImportVfp.Import.net_PohSaldo Then
-            typ = eTypNorritec.Pohľadávka
-        ElseIf importHelper.TypImp = ImportVfp.Import.net_ZavSaldo Then
-            typ = eTypNorritec.Záväzok
+        If importHelper.TypImp = eVfpFenrevelImport.UhradyKoVE Then
+            typ = eTypNorritec.Pohľadávky
+        ElseIf importHelper.TypImp = eVfpFenrevelImport.UhradyKoPE Then
+            typ = eTypNorritec.Záväzky
         End If
-        saldo = uow.FindObject(Of tSaldo)(CriteriaOperator.Parse($"{tSaldo.Fn_CisloDokladu} = ? And {tSaldo.Fn_Typ}=?", cisdok, typ))
+        saldo = uow.FindObject(Of tSaldo)(CriteriaOperator.Parse($"{NameOf(tSaldo.CisloDokladu)} = ? And {NameOf(tSaldo.Typ)}=?", cisdok, typ))
         InfoText = String.Format("č.dokladu  {0} Záznam: {1}", dbf.cisdok1, dbf.firma)
         If saldo Is Nothing Then
             ZaheTlacit = True
@@ -305,7 +305,7 @@ Partial Public Class ImportVfpFENREVEL
         doklad = Nothing
         Saldo = Nothing
 
-        If ImportHelper.Tpoh = MovementType.Pohľadávka Or ImportHelper.Tpoh = MovementType.Záväzok Then
+        If ImportHelper.Tpoh = MovementType.VE Or ImportHelper.Tpoh = MovementType.PE Then
             If ImportHelper.DokladFS IsNot Nothing Then
                 doklad = ImportHelper.DokladFS
             ElseIf ImportHelper.SaldoFS IsNot Nothing Then
@@ -323,7 +323,7 @@ Partial Public Class ImportVfpFENREVEL
             ' Invoice payments imported earlier hold this advance payment's zaznam in VfpZaznam1
             ' and are linked to it here. ImportUhradaFA links in the other direction, so the two
             ' records pair up whichever is imported first.
-            Dim strafaUhrada As XPCollection(Of tSaldoPol) = New XPCollection(Of tSaldoPol)(uow, CriteriaOperator.Parse($"{tPreddavokUhrada.Fn_VfpZaznam1} = ?", dbf.zaznam))
+            Dim strafaUhrada As XPCollection(Of tSaldoPol) = New XPCollection(Of tSaldoPol)(uow, CriteriaOperator.Parse($"{NameOf(tSaldoPol.VfpZaznam1)} = ?", dbf.zaznam))
             For Each Uhr As tSaldoPol In strafaUhrada
                 Uhr.ZdrojovaUhradaPF = SaldoPol
                 Uhr.zPredfaktury = True
@@ -339,7 +339,7 @@ Partial Public Class ImportVfpFENREVEL
         ImportPriebeh(ImportHelper.Priebeh & InfoText, String.Empty, String.Empty, -7, False, False)
         zapisLogovyRiadok(InfoText)
 
-        SaldoPol.Typ = eSaldoPolTyp.Uhrada
+        SaldoPol.Typ = eSaldoPolTyp.Úhrada
         SaldoPol.Zaznam = zaznam
         SaldoPol.Uhrada = dbf.uhciast
         SaldoPol.Datum = dbf.datum_u
@@ -483,7 +483,7 @@ Partial Public Class ImportVfpFENREVEL
                 lDokladPDF.Typ = uow.FindObject(GetType(tDokladTyp), CriteriaOperator.Parse("TypPohybu.Tpoh =? and TypPohybu.Kod =?", lDokladPDF.Tpoh, KodytPDFF))
             End If
             ' A number is assigned only when the document has none.
-            If lDokladPDF.CisloFa = 0 Then lDokladPDF.SetCislo(lDokladPDF.Typ, eNastav.Nové)
+            If lDokladPDF.CisloFa = 0 Then lDokladPDF.SetCislo(lDokladPDF.Typ, eNastav.CisloFA)
             lDokladPDF.Ucet = lDokladPDF.Typ.Ucet
             lDokladPDF.Datum = ltSaldoPol.Datum
             lDokladPDF.DatumDanPln = ltSaldoPol.Datum
@@ -509,21 +509,21 @@ Partial Public Class ImportVfpFENREVEL
         ' Nedefinovaná.
         Select Case for_uh
             Case "PP"
-                Return eFormaUhrady.Prevod
+                Return eFormaUhrady.PP
             Case "HOT"
-                Return eFormaUhrady.Hotovosť
+                Return eFormaUhrady.HOT
             Case "ZAP"
-                Return eFormaUhrady.Započítanie
+                Return eFormaUhrady.ZAP
             Case "ID"
-                Return eFormaUhrady.IDoklad
+                Return eFormaUhrady.ID
             Case "KR"
-                Return eFormaUhrady.Kreditka
+                Return eFormaUhrady.KR
             Case "IP"
                 Return eFormaUhrady.ImportSaldo
             Case "DOB"
-                Return eFormaUhrady.Dobropis
+                Return eFormaUhrady.DOB
             Case Else
-                Return eFormaUhrady.Nedefinovaná
+                Return eFormaUhrady.Nedefinovane
         End Select
 
     End Function

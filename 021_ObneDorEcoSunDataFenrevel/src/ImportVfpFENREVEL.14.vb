@@ -66,14 +66,14 @@ Partial Public Class ImportVfpFENREVEL
         ' Issue movements put the quantity into Vydaj and receipt movements into Prijem, with the
         ' other side zeroed. Any other movement type leaves an existing item's quantities as they
         ' were.
-        If tpoh = MovementType.eTpohODT Then
+        If tpoh = MovementType.OD_PFV Then
             strED2 = "ODT"
             strED3 = "OD"
             pol.Vydaj = dbf.kusy
             pol.vydaj_mj = dbf.kusy
             pol.Prijem = 0
             pol.Prijem_mj = 0
-        ElseIf tpoh = MovementType.eTpohOVT Then
+        ElseIf tpoh = MovementType.OV_PFD Then
             strED2 = "OVT"
             strED3 = "OV"
             pol.Vydaj = 0
@@ -112,7 +112,7 @@ Partial Public Class ImportVfpFENREVEL
 
         ' The VAT supply comes from the document type's zero-rate or base/reduced mapping. It ends
         ' up Nothing when the type or that mapping is missing.
-        If pol.DphSadzba.TypDph = eTypDph.Nulova Then
+        If pol.DphSadzba.TypDph = eDphTyp.Nulová Then
             pol.DphPlnenie = dokladOBJ.Typ?.DphPlnenieNulova?.PlnenieDph
         Else
             pol.DphPlnenie = dokladOBJ.Typ?.DphPlnenieZakladZnizen?.PlnenieDph
@@ -244,14 +244,14 @@ Partial Public Class ImportVfpFENREVEL
         Dim strED2 As String = String.Empty
         Dim strED3 As String = String.Empty
 
-        If tpoh = MovementType.eTpohCPD Then
+        If tpoh = MovementType.CP Then
             strED2 = "ODT"
             strED3 = "OD"
             pol.Vydaj = dbf.kusy
             pol.vydaj_mj = dbf.kusy
             pol.Prijem = 0
             pol.Prijem_mj = 0
-        ElseIf tpoh = MovementType.eTpohCPV Then
+        ElseIf tpoh = MovementType.CD Then
             strED2 = "OVT"
             strED3 = "OV"
             pol.Vydaj = 0
@@ -273,7 +273,7 @@ Partial Public Class ImportVfpFENREVEL
             pol.DphSadzba = DajObjekt(Of VatRate)(uow, CriteriaOperator.Parse(NameOf(VatRate.Percento) & "=?", 0), False, "", Nothing)
         End If
 
-        If pol.DphSadzba.TypDph = eTypDph.Nulova Then
+        If pol.DphSadzba.TypDph = eDphTyp.Nulová Then
             pol.DphPlnenie = dokladCPCD.Typ?.DphPlnenieNulova?.PlnenieDph
         Else
             pol.DphPlnenie = dokladCPCD.Typ?.DphPlnenieZakladZnizen?.PlnenieDph
@@ -364,10 +364,10 @@ Partial Public Class ImportVfpFENREVEL
             End If
         End If
 
-        If tpoh = MovementType.eTpohOVT Then
+        If tpoh = MovementType.OV_PFD Then
             Dim dokladOBJ As tDokladOPF = ImportHelper.DokladOBJ
             If DphDBF.spv = "3" Then
-                If dokladOBJ.Tpoh = MovementType.eTpohOVT Then dokladOBJ.SdsPoslane = True
+                If dokladOBJ.Tpoh = MovementType.OV_PFD Then dokladOBJ.SdsPoslane = True
             End If
 
         End If

@@ -27,7 +27,7 @@ Partial Public Class ImportVfpFENREVEL
         Pol = uow.FindObject(Of tVyrobnyPrikazPol)(CriteriaOperator.Parse("Zaznam=?", cisloVp))
         If Pol Is Nothing Then
             Pol = New tVyrobnyPrikazPol(uow)
-            Pol.PridelVlastnikaZaznamu()
+            lOrginalOID.PridelVlastnikaZaznamu(Pol)
             NovaPolozka = True
         End If
         ' Existing lines are renumbered too, in the order their rows arrive.
@@ -89,7 +89,7 @@ Partial Public Class ImportVfpFENREVEL
         If Pol.DphSadzba Is Nothing Then Pol.DphSadzba = DajObjekt(Of VatRate)(uow, CriteriaOperator.Parse("Percento=?", 0))
         ' If the order has no type or the type has no matching setting, DphPlnenie is left as
         ' Nothing.
-        If Pol.DphSadzba.TypDph = enumTypDph.oddelene_nizka Then
+        If Pol.DphSadzba.TypDph = eDphTyp.Nulová Then
             Pol.DphPlnenie = vp.Typ?.DphPlnenieNulova?.PlnenieDph
         Else
             Pol.DphPlnenie = vp.Typ?.DphPlnenieZakladZnizen?.PlnenieDph

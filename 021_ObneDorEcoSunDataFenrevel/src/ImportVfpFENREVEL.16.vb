@@ -149,7 +149,7 @@ Partial Public Class ImportVfpFENREVEL
         End If
         ' DphSadzba must be set at this point, so a 0% VatRate has to exist for rows whose
         ' percentage matches no rate.
-        If PolozkaFs.DphSadzba.TypDph = VatRate.eTypDph.NulovaSadzba Then
+        If PolozkaFs.DphSadzba.TypDph = eDphTyp.Nulová Then
             PolozkaFs.DphPlnenie = dokladFS.Typ?.DphPlnenieNulova?.PlnenieDph
             If tpoh = 200 Then 'FP
                 ' For movement 200 the document must be a tDokladPEVE, otherwise the cast

@@ -177,7 +177,7 @@ Partial Public Class ImportVfpFENREVEL
     Doklad = Nothing
     ' The invoice is found through its customer ledger entry, matching the document number to
     ' cislo_fa.
-    Saldo = DajObjekt(Of tSaldo)(uow, CriteriaOperator.Parse(String.Format("{0}=? and {1}=?", "CisloDokladu", "Agenda"), daj.cislo_fa, eSaldoAgenda.Odberatelia), False, "", Nothing)
+    Saldo = DajObjekt(Of tSaldo)(uow, CriteriaOperator.Parse(String.Format("{0}=? and {1}=?", "CisloDokladu", "Agenda"), daj.cislo_fa, eSaldoAgenda.FaktúryVystavené), False, "", Nothing)
     If Saldo IsNot Nothing Then
       ' DirectCast throws if the ledger entry's source is not a tDokladVE.
       Doklad = DirectCast(Saldo.Zdroj, tDokladVE)

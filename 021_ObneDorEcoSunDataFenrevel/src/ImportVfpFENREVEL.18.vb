@@ -46,7 +46,7 @@ Partial Public Class ImportVfpFENREVEL
         Dim lPos As tZlavaMnozstevnaPol
         ' Rows with an empty discount code are skipped without a log line.
         If Not String.IsNullOrEmpty(vfp.kod_zlavy) Then
-            lZlava = uow.FindObject(Of tZlavaMnozstevna)(CriteriaOperator.Parse(tZlavaMnozstevna.Pole.Nazov & "=?", vfp.kod_zlavy))
+            lZlava = uow.FindObject(Of tZlavaMnozstevna)(CriteriaOperator.Parse(tZlavaMnozstevna.ColumnNames.Nazov & "=?", vfp.kod_zlavy))
             If lZlava Is Nothing Then
                 lZlava = New tZlavaMnozstevna(uow)
                 lOrginalOID.PridelVlastnikaZaznamu(lZlava)
@@ -84,7 +84,7 @@ Partial Public Class ImportVfpFENREVEL
         Dim lZlava As tZlavaObratova = Nothing
         Dim lPos As tZlavaObratovaPol
         If Not String.IsNullOrEmpty(vfp.kod_zlavy) Then
-            lZlava = uow.FindObject(Of tZlavaObratova)(CriteriaOperator.Parse(tZlavaObratova.Pole.Nazov & "=?", vfp.kod_zlavy))
+            lZlava = uow.FindObject(Of tZlavaObratova)(CriteriaOperator.Parse(tZlavaObratova.ColumnNames.Nazov & "=?", vfp.kod_zlavy))
             If lZlava Is Nothing Then
                 lZlava = New tZlavaObratova(uow)
                 lOrginalOID.PridelVlastnikaZaznamu(lZlava)
@@ -120,7 +120,7 @@ Partial Public Class ImportVfpFENREVEL
         Dim lDoprava As tDoprava = Nothing
         If Not String.IsNullOrEmpty(vfp.s_doprav) Then
             ' Carriers are matched by name, so a repeated name reuses the existing record.
-            lDoprava = uow.FindObject(Of tDoprava)(CriteriaOperator.Parse(tDoprava.Pole.Nazov & "=?", vfp.s_doprav))
+            lDoprava = uow.FindObject(Of tDoprava)(CriteriaOperator.Parse(tDoprava.ColumnNames.Nazov & "=?", vfp.s_doprav))
             If lDoprava Is Nothing Then
                 lDoprava = New tDoprava(uow)
                 lOrginalOID.PridelVlastnikaZaznamu(lDoprava)
@@ -146,7 +146,7 @@ Partial Public Class ImportVfpFENREVEL
         If Not String.IsNullOrEmpty(HladanyHS) AndAlso HladanyHS.Length >= 1 Then
             Dim mojafirstcharhs = HladanyHS.Substring(0, 1)
             If Char.IsDigit(CChar(mojafirstcharhs)) Then
-                lHS = DajObjekt(Of CostCenter)(CostCenter.Pole.Cislo.ToString, HladanyHS, uow, False)
+                lHS = DajObjekt(Of CostCenter)(CostCenter.ColumnNames.Cislo.ToString, HladanyHS, uow, False)
                 If lHS IsNot Nothing Then
                     HS = lHS
                 Else
@@ -154,7 +154,7 @@ Partial Public Class ImportVfpFENREVEL
                 End If
                 predkont = Nothing
             Else
-                lPredKont = DajObjekt(Of tPredkontHs)(tPredkontHs.Pole.Kod.ToString, HladanyHS, uow, False)
+                lPredKont = DajObjekt(Of tPredkontHs)(tPredkontHs.ColumnNames.Kod.ToString, HladanyHS, uow, False)
                 If lPredKont IsNot Nothing Then
                     predkont = lPredKont
                 Else
@@ -179,7 +179,7 @@ Partial Public Class ImportVfpFENREVEL
         If Not String.IsNullOrEmpty(HladanyUcet) AndAlso HladanyUcet.Length >= 1 Then
             Dim mojafirstcharhs = HladanyUcet.Substring(0, 1)
             If Char.IsDigit(CChar(mojafirstcharhs)) Then
-                lUcet = DajObjekt(Of tUcetAnalytika)(tUcetAnalytika.Pole.Ucet.ToString, HladanyUcet, uow, False)
+                lUcet = DajObjekt(Of tUcetAnalytika)(tUcetAnalytika.ColumnNames.Ucet.ToString, HladanyUcet, uow, False)
                 If lUcet IsNot Nothing Then
                     ucet = lUcet
                 Else
@@ -187,7 +187,7 @@ Partial Public Class ImportVfpFENREVEL
                 End If
                 predkont = Nothing
             Else
-                lPredKont = DajObjekt(Of tPredkontUcet)(tPredkontUcet.Pole.Kod.ToString, HladanyUcet, uow, False)
+                lPredKont = DajObjekt(Of tPredkontUcet)(tPredkontUcet.ColumnNames.Kod.ToString, HladanyUcet, uow, False)
                 If lPredKont IsNot Nothing Then
                     predkont = lPredKont
                 Else
@@ -210,7 +210,7 @@ Partial Public Class ImportVfpFENREVEL
         Dim i As Integer = 0
         Dim nasiel As Boolean = False
         Dim typdokladu As tDokladTyp = Nothing
-        typdokladu = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse(tDokladTyp.Pole.VfpKod & "=?", tYP_FP))
+        typdokladu = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse(tDokladTyp.ColumnNames.VfpKod & "=?", tYP_FP))
         If typdokladu IsNot Nothing Then
             resKod = typdokladu.Kod
             nasiel = True
@@ -223,7 +223,7 @@ Partial Public Class ImportVfpFENREVEL
                         ' Tries the shortest prefix first, so a match on 3 characters wins over 4
                         ' or 5. If several types share that prefix, FindObject returns just one of
                         ' them.
-                        typdokladu = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("StartsWith(" & tDokladTyp.Pole.VfpKod.ToString & ", ?)", tYP_FP.Substring(0, i)))
+                        typdokladu = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("StartsWith(" & tDokladTyp.ColumnNames.VfpKod.ToString & ", ?)", tYP_FP.Substring(0, i)))
                         ' The match is used only if its Kod is at least i + 2 characters long. It
                         ' is cut to that length, so with i = 3 a Kod like "200-00" becomes
                         ' "200-0". A shorter Kod is ignored and the next longer prefix is tried.
@@ -249,7 +249,7 @@ Partial Public Class ImportVfpFENREVEL
             ' The five parts are trimmed before joining and stored as the bottom text of the
             ' helper's document type.
             Dim sText As String = CStr(data.vrch_f_1.Trim & data.vrch_f_2.Trim & data.vrch_f_3.Trim & data.vrch_f_4.Trim & data.vrch_f_5.Trim)
-            MyBase.ZapisPoznamku(tDokladTyp.Pole.TextSpodny.ToString, lImportHelper.lDokladTyp, sText)
+            MyBase.ZapisPoznamku(tDokladTyp.ColumnNames.TextSpodny.ToString, lImportHelper.lDokladTyp, sText)
             ' Tells the caller that this document type received a text. Nothing is committed here.
             lImportHelper.nasielTextKTypuDokladu = True
         End If
@@ -279,18 +279,18 @@ Partial Public Class ImportVfpFENREVEL
         Dim typdok As tDokladTyp = Nothing
         ' Codes shorter than 2 characters skip the VfpKod lookup and go straight to the fallback.
         If Not String.IsNullOrEmpty(data.typ) AndAlso data.typ.Length >= 2 Then
-            typdok = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse(tDokladTyp.Pole.VfpKod & "=?", data.typ))
+            typdok = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse(tDokladTyp.ColumnNames.VfpKod & "=?", data.typ))
         End If
         ' Unmatched types other than "0002", "0003" and "OZNA" fall back to a fixed document type,
         ' chosen in the order VP, NP, ZF. JV and ZL texts select no type, so such rows write
         ' nothing.
         If typdok Is Nothing And data.typ <> "0002" AndAlso data.typ <> "0003" AndAlso data.typ <> "OZNA" Then
             If textvrch_aktualneVP.IsNotEmpty() Or textspod_aktualneVP.IsNotEmpty() Then
-                typdok = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse(tDokladTyp.Pole.Kod & "=?", "200-00"))
+                typdok = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse(tDokladTyp.ColumnNames.Kod & "=?", "200-00"))
             ElseIf textvrch_aktualneNP.IsNotEmpty() Or textspod_aktualneNP.IsNotEmpty() Then
-                typdok = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse(tDokladTyp.Pole.Kod & "=?", "350-00"))
+                typdok = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse(tDokladTyp.ColumnNames.Kod & "=?", "350-00"))
             ElseIf textvrch_aktualneZF.IsNotEmpty() Or textspod_aktualneZF.IsNotEmpty() Then
-                typdok = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse(tDokladTyp.Pole.Kod & "=?", "500-00"))
+                typdok = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse(tDokladTyp.ColumnNames.Kod & "=?", "500-00"))
             ElseIf textvrch_aktualneJV.IsNotEmpty() Or textspod_aktualneJV.IsNotEmpty() Then
             ElseIf textvrch_aktualneZL.IsNotEmpty() Or textspod_aktualneZL.IsNotEmpty() Then
             End If
@@ -298,8 +298,8 @@ Partial Public Class ImportVfpFENREVEL
 
         If (typdok IsNot Nothing) Then
             ' Only the VP, D, NP and ZF texts are stored. The ZL and JV texts are never written.
-            MyBase.ZapisPoznamku(tDokladTyp.Pole.TextVrchny.ToString, typdok, textvrch_aktualneVP & textvrch_aktualneD & textvrch_aktualneNP & textvrch_aktualneZF)
-            MyBase.ZapisPoznamku(tDokladTyp.Pole.TextSpodny.ToString, typdok, textspod_aktualneVP & textspod_aktualneD & textspod_aktualneNP & textspod_aktualneZF)
+            MyBase.ZapisPoznamku(tDokladTyp.ColumnNames.TextVrchny.ToString, typdok, textvrch_aktualneVP & textvrch_aktualneD & textvrch_aktualneNP & textvrch_aktualneZF)
+            MyBase.ZapisPoznamku(tDokladTyp.ColumnNames.TextSpodny.ToString, typdok, textspod_aktualneVP & textspod_aktualneD & textspod_aktualneNP & textspod_aktualneZF)
             uow.CommitChanges()
         End If
 

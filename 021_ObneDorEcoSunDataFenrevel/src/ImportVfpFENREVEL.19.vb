@@ -463,7 +463,7 @@ Partial Public Class ImportVfpFENREVEL
         End If
 
         If kartaSkupina Is Nothing Then
-            Dim bolOriginal As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.SkupinaZasob_MAT, skupina, oidSkupiny, True)
+            Dim bolOriginal As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.MATSKUP, skupina, oidSkupiny, True)
             kartaSkupina = lOrginalOID.GetObjectByKey(Of tKartaSkupina)(uow, oidSkupiny)
         End If
 
@@ -527,7 +527,7 @@ Partial Public Class ImportVfpFENREVEL
         Dim mjp As Cis_mjPom
 
         If mj Is Nothing Then
-            Dim bolOriginal As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.MJ, lCis_mj.mj, oidMJ, True)
+            Dim bolOriginal As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.MERJED, lCis_mj.mj, oidMJ, True)
             mj = lOrginalOID.GetObjectByKey(Of tMJ)(uow, oidMJ)
         End If
 

@@ -117,7 +117,7 @@ Partial Public Class ImportVfpFENREVEL
 
     Private Sub DbfImportPceny(ByVal newkarta As tKarta, ByVal luow As UnitOfWorkEcoSun)
         Dim ImportHelper As New DbfImportHelper
-        ImportHelper.TypImp = DbfImportHelper.TypImportu.DodavatelskeCenyNaTovar
+        ImportHelper.TypImp = Global.ObneDor.EcoSun.Dbf.Import.Pomocne.eTypImportu.FenrevelKatalogDranodor
         ' Without a card, every supplier price in pceny.dbf is imported; with a card, only the
         ' rows for its material.
         If newkarta Is Nothing Then
@@ -201,7 +201,7 @@ Partial Public Class ImportVfpFENREVEL
 
         ' FA compares agenda 1; every other movement type compares agenda -1.
         Dim _typ As eSaldoAgenda
-        If typ = MovementType.FA Then
+        If typ = MovementType.VE Then
             _typ = 1
         Else
             _typ = -1

@@ -50,7 +50,7 @@ Partial Public Class ImportVfpFENREVEL
         ' In this mode only Stav00 of an existing card is written; no card is created.
         If FenrevelParametre.ImportPocStavov Then
             Dim _oid As Guid = New Guid
-            Dim OidJe As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.SkladKarty, Z_CmatSklad, _oid, False)
+            Dim OidJe As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.SKKA, Z_CmatSklad, _oid, False)
             karta = DajKartu(uow, vfp, _oid)
             If karta IsNot Nothing Then
                 karta.AplikacnaLogikaVypnuta = True
@@ -62,7 +62,7 @@ Partial Public Class ImportVfpFENREVEL
             If FenrevelParametre.ImportBaleni Then
                 If vfp.pocmj_mat < 2 Then Exit Sub ' ak nie sú balenia, nemá to zmysel ani hľadať
                 Dim _oidKatalog As Guid = New Guid
-                Dim OidJe1 As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.Katalog, z_Katalog, _oidKatalog, False)
+                Dim OidJe1 As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.KATA, z_Katalog, _oidKatalog, False)
                 katalog = lOrginalOID.GetObjectByKey(Of tKatalog)(uow, _oidKatalog)
                 ' Packages are attached only to a catalogue item that already exists.
                 If katalog IsNot Nothing Then
@@ -73,9 +73,9 @@ Partial Public Class ImportVfpFENREVEL
                 End If
             Else
                 Dim matCislo As String = z_cmat
-                Dim JeOid As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.Katalog, z_Katalog, oidKatalog, False)
+                Dim JeOid As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.KATA, z_Katalog, oidKatalog, False)
                 Dim aktPriebeh As String = $"{ImportHelper.Priebeh}Sklad: {Sklad.Cislo} karta: {matCislo}"
-                ImportPriebeh(aktPriebeh, String.Empty, String.Empty, eColorIndexKonzola.Green, False, False)
+                ImportPriebeh(aktPriebeh, String.Empty, String.Empty, ConsoleColor.Green, False, False)
                 katalog = lOrginalOID.GetObjectByKey(Of tKatalog)(uow, oidKatalog)
 
                 ' The new catalogue item takes oidKatalog as its key. JeOid is forced so that the
@@ -211,22 +211,22 @@ Partial Public Class ImportVfpFENREVEL
                     katalog.CenaNakupBezDph = vfp.cena_n
                     ' The purchase price with VAT is derived from the net price and
                     ' katalog.DphSadzba, so the rate must be assigned before this call.
-                    PrepoctyOasis.VypocitajCenyZdola(katalog.CenaNakupBezDph, katalog.CenaNakupSDph, katalog.DphSadzba, eCharakterCeny.Normalna, RoundingMode.Default, False)
+                    PrepoctyOasis.VypocitajCenyZdola(katalog.CenaNakupBezDph, katalog.CenaNakupSDph, katalog.DphSadzba, eCharakterCeny.Veľkoobchodná, RoundingMode.Podľa_nastavenia, False)
                     katalog.CenaNakupBezDphS = vfp.cens_n
-                    PrepoctyOasis.VypocitajCenyZdola(katalog.CenaNakupBezDphS, katalog.CenaNakupSDphS, katalog.DphSadzba, eCharakterCeny.Normalna, RoundingMode.Default, False)
+                    PrepoctyOasis.VypocitajCenyZdola(katalog.CenaNakupBezDphS, katalog.CenaNakupSDphS, katalog.DphSadzba, eCharakterCeny.Veľkoobchodná, RoundingMode.Podľa_nastavenia, False)
                 End If
 
                 ' T, M, V and unknown types all count as tangible. The finer distinction is kept
                 ' on the card type when a card is created.
                 Select Case vfp.typ
                     Case "T"
-                        katalog.Charakter = eCharakterKarty.Hmotny
+                        katalog.Charakter = eCharakterKarty.Skladová
                     Case "M"
-                        katalog.Charakter = eCharakterKarty.Hmotny
+                        katalog.Charakter = eCharakterKarty.Skladová
                     Case "V"
-                        katalog.Charakter = eCharakterKarty.Hmotny
+                        katalog.Charakter = eCharakterKarty.Skladová
                     Case "X"
-                        katalog.Charakter = eCharakterKarty.Sluzby
+                        katalog.Charakter = eCharakterKarty.Sluzba
                     Case "O"
                         katalog.Charakter = eCharakterKarty.EkoPoplatky
                     Case "N"
@@ -234,7 +234,7 @@ Partial Public Class ImportVfpFENREVEL
                     Case "K"
                         katalog.Charakter = eCharakterKarty.Kaucie
                     Case Else
-                        katalog.Charakter = eCharakterKarty.Hmotny
+                        katalog.Charakter = eCharakterKarty.Skladová
                 End Select
 
                 If Not String.IsNullOrEmpty(vfp.matskup) Then katalog.KartaSkupina = DajObjekt(Of tKartaSkupina)("Skupina", vfp.matskup, uow, True)
@@ -349,7 +349,7 @@ Partial Public Class ImportVfpFENREVEL
                 If JePodskladovaKarta(uow, vfp) Then
                     'na rozdiel od konverzie s FENREVEL_KATALOG.oid sa normálny Katalóg získa cez Cislo=FENREVEL_KARTY.LEFT(FENREVEL_KARTY.CMAT,PocetZnakovPodsklad)
                     Dim noveCislo As String = Left(vfp.cmat, PocetZnakovPodsklad)
-                    katalogPodSklad = uow.FindObject(Of tKatalog)(CriteriaOperator.Parse("Cislo=? and (VariantTyp=? or VariantTyp=?)", noveCislo, tKatalog.eVariantTyp.KatalogovaPodskladova, tKatalog.eVariantTyp.Normal))
+                    katalogPodSklad = uow.FindObject(Of tKatalog)(CriteriaOperator.Parse("Cislo=? and (VariantTyp=? or VariantTyp=?)", noveCislo, tKatalog.eVariantTyp.KatalogovaPodskladova, tKatalog.eVariantTyp.Ziadny))
                     If katalogPodSklad Is Nothing Then
                         katalogPodSklad = New tKatalog(uow)
                         ' A newly created parent copies its properties from this item before
@@ -366,7 +366,7 @@ Partial Public Class ImportVfpFENREVEL
                     katalog.Nazov = vfp.nazov
                 End If
                 ' The card uses the same warehouse-plus-item key built above.
-                Dim OidOK As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.SkladKarty, Z_CmatSklad, oidKarta, False)
+                Dim OidOK As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.SKKA, Z_CmatSklad, oidKarta, False)
                 karta = DajKartu(uow, vfp, oidKarta)
 
 
@@ -392,7 +392,7 @@ Partial Public Class ImportVfpFENREVEL
                     zapisLogovyRiadok(InfoText)
                     Select Case vfp.typ
                         Case "T"
-                            karta.Typ = eTypKarty.Hmotny
+                            karta.Typ = eTypKarty.Tovar
                         Case "M"
                             karta.Typ = eTypKarty.Motorova
                         Case "V"
@@ -410,7 +410,7 @@ Partial Public Class ImportVfpFENREVEL
                         Case "K"
                             karta.Typ = eTypKarty.Kaucie
                         Case Else
-                            karta.Typ = eTypKarty.Neurceny
+                            karta.Typ = eTypKarty.Undefined
                     End Select
 
                 End If
@@ -466,55 +466,55 @@ Partial Public Class ImportVfpFENREVEL
                 If Sklad.Neviazany Then
                     karta.DphSadzba = DajObjekt(Of VatRate)("Percento", vfp.dph, uow, True)
                     If karta.DphSadzba Is Nothing Then karta.DphSadzba = DajObjekt(Of VatRate)("Percento", 0, uow, True)
-                    karta.CenaBezDph1Neviazana = vfp.cena_p1
-                    karta.CenaDph1Neviazana = vfp.cena_p1d
-                    karta.PlatnostCeny1Neviazana = vfp.dat_zmc1
-                    karta.CenaBezDph1SNeviazana = vfp.cens_p1
-                    karta.CenaDph1SNeviazana = vfp.cens_p1d
-                    karta.Prirazka1Neviazana = vfp.prir1
+                    karta.CenaBezDph1 = vfp.cena_p1
+                    karta.CenaDph1 = vfp.cena_p1d
+                    karta.PlatnostCeny1 = vfp.dat_zmc1
+                    karta.CenaBezDph1S = vfp.cens_p1
+                    karta.CenaDph1S = vfp.cens_p1d
+                    karta.Prirazka1 = vfp.prir1
                     NastavBlokovana(karta, vfp, "Neviazana", 1)
-                    karta.CenaBezDph2Neviazana = vfp.cena_p2
-                    karta.CenaDph2Neviazana = vfp.cena_p2d
-                    karta.PlatnostCeny2Neviazana = vfp.dat_zmc2
-                    karta.CenaBezDph2SNeviazana = vfp.cens_p2
-                    karta.CenaDph2SNeviazana = vfp.cens_p2d
-                    karta.Prirazka2Neviazana = vfp.prir2
+                    karta.CenaBezDph2 = vfp.cena_p2
+                    karta.CenaDph2 = vfp.cena_p2d
+                    karta.PlatnostCeny2 = vfp.dat_zmc2
+                    karta.CenaBezDph2S = vfp.cens_p2
+                    karta.CenaDph2S = vfp.cens_p2d
+                    karta.Prirazka2 = vfp.prir2
                     NastavBlokovana(karta, vfp, "Neviazana", 2)
-                    karta.CenaBezDph3Neviazana = vfp.cena_p3
-                    karta.CenaDph3Neviazana = vfp.cena_p3d
-                    karta.PlatnostCeny3Neviazana = vfp.dat_zmc3
-                    karta.CenaBezDph3SNeviazana = vfp.cens_p3
-                    karta.CenaDph3SNeviazana = vfp.cens_p3d
-                    karta.Prirazka3Neviazana = vfp.prir3
+                    karta.CenaBezDph3 = vfp.cena_p3
+                    karta.CenaDph3 = vfp.cena_p3d
+                    karta.PlatnostCeny3 = vfp.dat_zmc3
+                    karta.CenaBezDph3S = vfp.cens_p3
+                    karta.CenaDph3S = vfp.cens_p3d
+                    karta.Prirazka3 = vfp.prir3
                     NastavBlokovana(karta, vfp, "Neviazana", 3)
-                    karta.CenaBezDph4Neviazana = vfp.cena_p4
-                    karta.CenaDph4Neviazana = vfp.cena_p4d
-                    karta.PlatnostCeny4Neviazana = vfp.dat_zmc4
-                    karta.CenaBezDph4SNeviazana = vfp.cens_p4
-                    karta.CenaDph4SNeviazana = vfp.cens_p4d
-                    karta.Prirazka4Neviazana = vfp.prir4
+                    karta.CenaBezDph4 = vfp.cena_p4
+                    karta.CenaDph4 = vfp.cena_p4d
+                    karta.PlatnostCeny4 = vfp.dat_zmc4
+                    karta.CenaBezDph4S = vfp.cens_p4
+                    karta.CenaDph4S = vfp.cens_p4d
+                    karta.Prirazka4 = vfp.prir4
                     NastavBlokovana(karta, vfp, "Neviazana", 4)
-                    karta.CenaBezDph5Neviazana = vfp.cena_p5
-                    karta.CenaDph5Neviazana = vfp.cena_p5d
-                    karta.PlatnostCeny5Neviazana = vfp.dat_zmc5
-                    karta.CenaBezDph5SNeviazana = vfp.cens_p5
-                    karta.CenaDph5SNeviazana = vfp.cens_p5d
-                    karta.Prirazka5Neviazana = vfp.prir5
+                    karta.CenaBezDph5 = vfp.cena_p5
+                    karta.CenaDph5 = vfp.cena_p5d
+                    karta.PlatnostCeny5 = vfp.dat_zmc5
+                    karta.CenaBezDph5S = vfp.cens_p5
+                    karta.CenaDph5S = vfp.cens_p5d
+                    karta.Prirazka5 = vfp.prir5
                     NastavBlokovana(karta, vfp, "Neviazana", 5)
-                    karta.CenaBezDph6Neviazana = vfp.cena_p6
-                    karta.CenaDph6Neviazana = vfp.cena_p6d
-                    karta.PlatnostCeny6Neviazana = vfp.dat_zmc6
-                    karta.CenaBezDph6SNeviazana = vfp.cens_p6
-                    karta.CenaDph6SNeviazana = vfp.cens_p6d
-                    karta.Prirazka6Neviazana = vfp.prir6
+                    karta.CenaBezDph6 = vfp.cena_p6
+                    karta.CenaDph6 = vfp.cena_p6d
+                    karta.PlatnostCeny6 = vfp.dat_zmc6
+                    karta.CenaBezDph6S = vfp.cens_p6
+                    karta.CenaDph6S = vfp.cens_p6d
+                    karta.Prirazka6 = vfp.prir6
                     NastavBlokovana(karta, vfp, "Neviazana", 6)
 
-                    karta.CenaNakupBezDphNeviazana = vfp.cena_n
+                    karta.CenaNakupBezDph = vfp.cena_n
                     ' Unbound warehouses derive purchase prices from the card's own rate, which is
                     ' set at the top of this block.
-                    PrepoctyOasis.VypocitajCenyZdola(karta.CenaNakupBezDphNeviazana, karta.CenaNakupSDphNeviazana, karta.DajDphSadzba(), eCharakterCeny.Normalna, RoundingMode.Default, False)
-                    karta.CenaNakupBezDphSNeviazana = vfp.cens_n
-                    PrepoctyOasis.VypocitajCenyZdola(karta.CenaNakupBezDphSNeviazana, karta.CenaNakupSDphSNeviazana, karta.DajDphSadzba(), eCharakterCeny.Normalna, RoundingMode.Default, False)
+                    PrepoctyOasis.VypocitajCenyZdola(karta.CenaNakupBezDph, karta.CenaNakupSDph, karta.DajDphSadzba(), eCharakterCeny.Veľkoobchodná, RoundingMode.Podľa_nastavenia, False)
+                    karta.CenaNakupBezDphS = vfp.cens_n
+                    PrepoctyOasis.VypocitajCenyZdola(karta.CenaNakupBezDphS, karta.CenaNakupSDphS, karta.DajDphSadzba(), eCharakterCeny.Veľkoobchodná, RoundingMode.Podľa_nastavenia, False)
                     karta.KartaSkupina = DajObjekt(Of tKartaSkupina)("Skupina", vfp.matskup, uow, True)
                     karta.DatumZavedenia = vfp.datum
                 End If
@@ -523,7 +523,7 @@ Partial Public Class ImportVfpFENREVEL
                 ' with a factor of 1.
                 If Not vfp.z_cmato.IsEmpty Then
                     Dim vsOidObal As Guid = New Guid
-                    Dim _OidObalOK As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.Katalog, vfp.z_cmato, vsOidObal, False)
+                    Dim _OidObalOK As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.KATA, vfp.z_cmato, vsOidObal, False)
                     Dim vsKatalogObal As tKatalog = Nothing
                     vsKatalogObal = lOrginalOID.GetObjectByKey(Of tKatalog)(uow, vsOidObal)
                     If vsKatalogObal Is Nothing Then
@@ -535,7 +535,7 @@ Partial Public Class ImportVfpFENREVEL
                         InfoText = String.Format("Nový neoddeliteľný obal číslo: {0}  názov: {1}", z_cmat, z_nazov)
                         zapisLogovyRiadok(InfoText)
                     End If
-                    PriradObalMjpv(uow, katalog, vsKatalogObal, eTypMJ.NeoddelitelnyObal, 1)
+                    PriradObalMjpv(uow, katalog, vsKatalogObal, eTypMJ.ObalNeoddeliteľný, 1)
                 End If
 
                 ' Packages are added only when a package holds more than one unit.

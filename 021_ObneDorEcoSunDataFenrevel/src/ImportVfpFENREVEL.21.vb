@@ -74,9 +74,9 @@ Partial Public Class ImportVfpFENREVEL
         lMJ.WriteLog = False
         lMJ.ReferencnaMJ = Katalog.MJ
         lMJ.MJ = balenie
-        lMJ.Funkcia = eFunkciaMJ.Balenia
+        lMJ.Funkcia = eFunkciaMJ.Krát
         lMJ.Konstanta = konstanta
-        lMJ.Typ = eTypMJ.Mnozstvo
+        lMJ.Typ = eTypMJ.Balenie
         ' The packing unit always becomes the receiving unit, whether it was found or newly
         ' created.
         Katalog.PrijmovaMJ = lMJ
@@ -112,7 +112,7 @@ Partial Public Class ImportVfpFENREVEL
             ' If no organisation has this z_r1, the supplier is imported from the source table
             ' and then looked up again.
             If lOrganizacia Is Nothing Then
-                DbfImportDodod(ImportModeDdod.DodFENREVEL, z_r1, Not String.IsNullOrEmpty(Rok))
+                DbfImportDodod(ImportModeDdod.OasisDododFullPovolene, z_r1, Not String.IsNullOrEmpty(Rok))
                 lOrganizacia = DajObjekt(Of tOrganizacia)(uow, p.Parse($"z_r1=?", z_r1))
             End If
 
@@ -171,7 +171,7 @@ Partial Public Class ImportVfpFENREVEL
                 KatalogCloDPH = KartaClodDPHUow.FindObject(Of tKatalog)(p.Parse($"({NameOf(tKatalog.Cislo)} = ?)", sCenrum))
                 If KatalogCloDPH Is Nothing Then
                     KatalogCloDPH = New tKatalog(KartaClodDPHUow)
-                    KatalogCloDPH.Charakter = eCharakterKarty.Clo
+                    KatalogCloDPH.Charakter = eCharakterKarty.JCD
                     KatalogCloDPH.Cislo = sCenrum
                     KatalogCloDPH.Nazov = $"Clo DPH {percento}%"
                     KatalogCloDPH.DphSadzba = DajObjekt(Of VatRate)(KartaClodDPHUow, p.Parse("Percento=?", CDec(percento)), False, "", Nothing)
@@ -225,12 +225,12 @@ Partial Public Class ImportVfpFENREVEL
         ' Vyrobok - Skladová
         Dim KeyVyrobok As String = $"{VyrobokSklad}_{VyrobokKod}"
         Dim oidVyrobok As Guid
-        lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.eSkladKarta, KeyVyrobok, oidVyrobok, False)
+        lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.SKKA, KeyVyrobok, oidVyrobok, False)
         VyrobokKarta = DajObjekt(Of tKarta)(uow, p.Parse("Oid = ? ", oidVyrobok))
         ' Komponent - Skladová
         Dim KeyKomponent As String = $"{KomponsntSklad}_{KomponsntKod}"
         Dim oidKomponent As Guid
-        lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.eSkladKarta, KeyKomponent, oidKomponent, False)
+        lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.SKKA, KeyKomponent, oidKomponent, False)
         KomponentKarta = DajObjekt(Of tKarta)(uow, p.Parse("Oid = ? ", oidKomponent))
 
         ' Komponenti - Vyrobok 
@@ -268,30 +268,30 @@ Partial Public Class ImportVfpFENREVEL
             Komponentar.CenaPevna = lPredpis.cenas             '*** Ak v FENREVEL-e bola pevná prirážka, tak sa prenáša aj pevná cena.
             Komponentar.Prirazka = lPredpis.per_rez
             Komponentar.CenaNavrhova = lPredpis.cenan ' návrhová cena
-            Dim AkaCena As eCenaKomponentu = eCenaKomponentu.Nenastavena
+            Dim AkaCena As eCenaKomponentu = eCenaKomponentu.Pevná
             ' Codes not listed here keep Nenastavena.
             Select Case lPredpis.cenaz
 
                 Case "K"
-                    AkaCena = eCenaKomponentu.Navrhova
+                    AkaCena = eCenaKomponentu.Kalkulačná
                 Case "S"
-                    AkaCena = eCenaKomponentu.Priemerna
+                    AkaCena = eCenaKomponentu.Skladová
                 Case "N"
-                    AkaCena = eCenaKomponentu.NakupnaSDPH
+                    AkaCena = eCenaKomponentu.Nákupná_cena
                 Case "1"
                     AkaCena = eCenaKomponentu.Posledna
                 Case "2"
-                    AkaCena = eCenaKomponentu.Cenova_1
+                    AkaCena = eCenaKomponentu.Cena_1
                 Case "3"
-                    AkaCena = eCenaKomponentu.Cenova_2
+                    AkaCena = eCenaKomponentu.Cena_2
                 Case "4"
-                    AkaCena = eCenaKomponentu.Cenova_3
+                    AkaCena = eCenaKomponentu.Cena_3
                 Case "5"
-                    AkaCena = eCenaKomponentu.Cenova_4
+                    AkaCena = eCenaKomponentu.Cena_4
                 Case "6"
-                    AkaCena = eCenaKomponentu.Cenova_5
+                    AkaCena = eCenaKomponentu.Cena_5
                 Case "0"
-                    AkaCena = eCenaKomponentu.Nenastavena
+                    AkaCena = eCenaKomponentu.Pevná
             End Select
             Komponentar.AkaCena = AkaCena
             '*** V Oase je pre Recepty absolútne množstvo.
@@ -341,7 +341,7 @@ Partial Public Class ImportVfpFENREVEL
             '' CMAT - Skladová
             Dim lKartaFenrevel_cmat As String = lPcena.cmat
             Dim oid As Guid
-            lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.eKatalogKarty, lKartaFenrevel_z_cmat, oid, False)
+            lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.KATA, lKartaFenrevel_z_cmat, oid, False)
             Dim Katalog As tKatalog = DajObjekt(Of tKatalog)(uow, p.Parse("Oid = ? ", oid))
 
             lKatalog = Katalog

@@ -16,9 +16,9 @@ Partial Public Class ImportVfpFENREVEL
     Private Sub ImportFenrevelParamDokladov(row As DataRow, uow As UnitOfWorkEcoSun, ImportHelper As DbfImportHelper)
         Dim vfpParDokladStlpce As Dbf.Import.Par_Doklady
         Select Case ImportHelper.Tpoh
-            Case MovementKind.Vydajka
+            Case MovementType.VE
                 vfpParDokladStlpce = DajVfpDbf(Of Import.Par_Ve)(row)
-            Case MovementKind.Prijemka
+            Case MovementType.PE
                 vfpParDokladStlpce = DajVfpDbf(Of Import.Par_Pe)(row)
             Case Else
                 vfpParDokladStlpce = DajVfpDbf(Of Import.Par_Doklady)(row)
@@ -51,7 +51,7 @@ Partial Public Class ImportVfpFENREVEL
         parStlp.stlpec6Zapnuty = vfpParDokladStlpce.pol6l
 
         Select Case ImportHelper.Tpoh
-            Case MovementKind.Vydajka
+            Case MovementType.VE
                 ' The cast holds only because the first Select built a Par_Ve for this same
                 ' Tpoh. Both Select blocks must stay aligned, or this throws
                 ' InvalidCastException.
@@ -75,7 +75,7 @@ Partial Public Class ImportVfpFENREVEL
                 ' This flag is kept on the importer instance, not written to the settings
                 ' object like the values above.
                 NeprenasatPoznamkuOrganizacie = Convert.ToBoolean(vfpParDokladVydaj.p_nepozd)
-            Case MovementKind.Prijemka
+            Case MovementType.PE
                 ' Receipts write price-change limits to the user settings, but the
                 ' card-marking and item-discount flags go to the global settings.
                 Dim vfpParDokladPrijem = DirectCast(vfpParDokladStlpce, Import.Par_Pe)
@@ -84,7 +84,7 @@ Partial Public Class ImportVfpFENREVEL
                 uow.AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.HornaHranicaZmenyPredCeny = vfpParDokladPrijem.p_max
                 ' Only typcen = 2 selects P_cena2. Every other value, including 0, falls back
                 ' to Nakupne_ceny.
-                uow.AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.ZmenuCenyPredCenyVykonatPodla = If(vfpParDokladPrijem.typcen = 2, eZmenaCenyNakupu.P_cena2, eZmenaCenyNakupu.Nakupne_ceny)
+                uow.AplikaciaDataEcoSun.Nastavenia.UzivatelOasis.ZmenuCenyPredCenyVykonatPodla = If(vfpParDokladPrijem.typcen = 2, eZmenaCenyNakupu.PriemernaCena, eZmenaCenyNakupu.PoslednaNakupCena)
 
                 uow.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.OznacitSkladKartuX = Convert.ToBoolean(vfpParDokladPrijem.p_cx)
 

@@ -330,14 +330,14 @@ Partial Public Class ImportVfpFENREVEL
 
         ' Type codes other than 1 and 2 leave Typ unchanged.
         If lTypCennika = 1 Then
-            iCennik.Typ = tCennik.eTypCennika.NakupnejCeny
+            iCennik.Typ = tCennik.eTypCennika.Nakupny
         ElseIf lTypCennika = 2 Then
-            iCennik.Typ = tCennik.eTypCennika.PredajnejCeny
+            iCennik.Typ = tCennik.eTypCennika.Predaj
         End If
 
         ' An organization is linked only to purchase price lists that name a firm. An existing
         ' link is left as it is.
-        If iCennik.Typ = tCennik.eTypCennika.NakupnejCeny AndAlso
+        If iCennik.Typ = tCennik.eTypCennika.Nakupny AndAlso
             Not String.IsNullOrEmpty(Ind_Zozn.firma_cz) Then
             Dim iOrganizacia As tOrganizacia =
                     uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse(String.Format("{0}=?", NameOf(tOrganizacia.z_r1)), Ind_Zozn.z_r1_cz))
@@ -358,14 +358,14 @@ Partial Public Class ImportVfpFENREVEL
 
         Dim lPlatnost As Decimal = Ind_Zozn.platn_cz
         If lPlatnost = 1 Then
-            iCennik.Platnost = tCennik.ePlatnost.Nemeniaca
+            iCennik.Platnost = tCennik.ePlatnost.Platný
         ElseIf lPlatnost = 2 Then
             iCennik.Platnost = tCennik.ePlatnost.Rozsirujuca
             ' A date is taken as given for extending validity. For limited validity, each
             ' bound is set only when the source date is later than Date.MinValue.
             iCennik.DatumOd = Ind_Zozn.datum_ocz
         ElseIf lPlatnost = 3 Then
-            iCennik.Platnost = tCennik.ePlatnost.Obmedzena
+            iCennik.Platnost = tCennik.ePlatnost.Platný_Od_Do
             If Ind_Zozn.datum_ocz > Date.MinValue Then iCennik.DatumOd = Ind_Zozn.datum_ocz
             If Ind_Zozn.datum_pcz > Date.MinValue Then iCennik.DatumDo = Ind_Zozn.datum_pcz
         End If
@@ -376,19 +376,19 @@ Partial Public Class ImportVfpFENREVEL
         ' Price level codes come in pairs. For example, 1 or 2 gives the first level and 7 or
         ' 8 the fourth. Codes above 12 leave PlatiPreCenu unchanged.
         If lZobCenu = 0 Then
-            iCennik.PlatiPreCenu = tCennik.eHladina.Nezadana
+            iCennik.PlatiPreCenu = tCennik.eHladina.Vsetky
         ElseIf lZobCenu = 1 OrElse lZobCenu = 2 Then
-            iCennik.PlatiPreCenu = tCennik.eHladina.Prva
+            iCennik.PlatiPreCenu = tCennik.eHladina.Cena_1
         ElseIf lZobCenu = 3 OrElse lZobCenu = 4 Then
-            iCennik.PlatiPreCenu = tCennik.eHladina.Druha
+            iCennik.PlatiPreCenu = tCennik.eHladina.Cena_2
         ElseIf lZobCenu = 5 OrElse lZobCenu = 6 Then
-            iCennik.PlatiPreCenu = tCennik.eHladina.Tretia
+            iCennik.PlatiPreCenu = tCennik.eHladina.Cena_3
         ElseIf lZobCenu = 7 OrElse lZobCenu = 8 Then
-            iCennik.PlatiPreCenu = tCennik.eHladina.Stvrta
+            iCennik.PlatiPreCenu = tCennik.eHladina.Cena_4
         ElseIf lZobCenu = 9 OrElse lZobCenu = 10 Then
-            iCennik.PlatiPreCenu = tCennik.eHladina.Piata
+            iCennik.PlatiPreCenu = tCennik.eHladina.Cena_5
         ElseIf lZobCenu = 11 OrElse lZobCenu = 12 Then
-            iCennik.PlatiPreCenu = tCennik.eHladina.Sesta
+            iCennik.PlatiPreCenu = tCennik.eHladina.Cena_6
         End If
 
         If Not String.IsNullOrEmpty(Ind_Zozn.sklad_cz) Then
@@ -470,25 +470,25 @@ Partial Public Class ImportVfpFENREVEL
         ' The price list's level picks which pair of price columns is used. An unset level
         ' falls back to the first pair. Any other value leaves both prices unchanged.
         Select Case CType(ImportHelper.XpObjekt, tCennik).PlatiPreCenu
-            Case tCennik.eHladina.Prva
+            Case tCennik.eHladina.Cena_1
                 iCennikPol.CenaBezDph = Ind_Cen.cena_p1
                 iCennikPol.CenaDph = Ind_Cen.cena_p1d
-            Case tCennik.eHladina.Druha
+            Case tCennik.eHladina.Cena_2
                 iCennikPol.CenaBezDph = Ind_Cen.cena_p2
                 iCennikPol.CenaDph = Ind_Cen.cena_p2d
-            Case tCennik.eHladina.Tretia
+            Case tCennik.eHladina.Cena_3
                 iCennikPol.CenaBezDph = Ind_Cen.cena_p3
                 iCennikPol.CenaDph = Ind_Cen.cena_p3d
-            Case tCennik.eHladina.Stvrta
+            Case tCennik.eHladina.Cena_4
                 iCennikPol.CenaBezDph = Ind_Cen.cena_p4
                 iCennikPol.CenaDph = Ind_Cen.cena_p4d
-            Case tCennik.eHladina.Piata
+            Case tCennik.eHladina.Cena_5
                 iCennikPol.CenaBezDph = Ind_Cen.cena_p5
                 iCennikPol.CenaDph = Ind_Cen.cena_p5d
-            Case tCennik.eHladina.Sesta
+            Case tCennik.eHladina.Cena_6
                 iCennikPol.CenaBezDph = Ind_Cen.cena_p6
                 iCennikPol.CenaDph = Ind_Cen.cena_p6d
-            Case tCennik.eHladina.Nezadana
+            Case tCennik.eHladina.Vsetky
                 iCennikPol.CenaBezDph = Ind_Cen.cena_p1
                 iCennikPol.CenaDph = Ind_Cen.cena_p1d
         End Select

@@ -329,7 +329,7 @@ Partial Public Class ImportVfpFENREVEL
         ' A birth number that passes the check and has at least 10 digits makes the card holder a
         ' person. Anything else makes it an organisation. For example, a 9-digit number goes to
         ' the organisation branch even if the check returns 1.
-        If (KontrolaRodnehoCisla(lEKar.rodne_c.ToString()) = 1 And lEKar.rodne_c.ToString().Length > 9) Then
+        If (DataSpolfunEcoSun.KontrolaRodnehoCisla(lEKar.rodne_c.ToString()) = 1 And lEKar.rodne_c.ToString().Length > 9) Then
             PriradZkOsoba(uow, lEKar, lZakaznickaKarta)
         Else
             PriradZkOrganizacia(uow, lEKar, lZakaznickaKarta)

@@ -41,7 +41,7 @@ Partial Public Class ImportVfpFENREVEL
 
         ' Katalog1 (the product) goes in as Katalog and Katalog (the packaging) goes in as Obal,
         ' so swapping these arguments would invert the link.
-        Dim mj As tMjPV = PriradObalMjpv(uow, Katalog1, Katalog, eTypMJ.Oddelenie, Dbf.pocmj_mat)
+        Dim mj As tMjPV = PriradObalMjpv(uow, Katalog1, Katalog, eTypMJ.ObalOddeliteľný, Dbf.pocmj_mat)
 
         zapisLogovyRiadok("*")
         InfoText = "Nové priradenie obalu: " & mj.Katalog.CisloNazov & " - " & mj.Obal.Nazov
@@ -73,7 +73,7 @@ Partial Public Class ImportVfpFENREVEL
         MJP.ReferencnaMJ = Katalog.MJ
         ' The unit is fetched by the product's own unit code, so MJ and ReferencnaMJ share a code.
         MJP.MJ = DajObjekt(Of tMJ)("Kod", Katalog.MJ.Kod, uow, True)
-        MJP.Funkcia = eFunkciaMJ.Obal
+        MJP.Funkcia = eFunkciaMJ.Krát
         MJP.Konstanta = Konstanta
         MJP.Typ = TypObalu
 
@@ -403,14 +403,14 @@ Partial Public Class ImportVfpFENREVEL
         Dim Operacia As tVyrobnaOperacia = DajObjekt(Of tVyrobnaOperacia)(uow, CriteriaOperator.Parse($"{NameOf(tVyrobnaOperacia.Kod)} = ?", Dbf.cope), False, "", Nothing)
 
         Dim VN As tVykonovaNorma
-        VN = DajObjekt(Of tVykonovaNorma)(uow, CriteriaOperator.Parse($"{NameOf(tVykonovaNorma.Vyrobok)}=? and {NameOf(tVykonovaNorma.PoradoveCislo)}=? and {NameOf(tVykonovaNorma.Operacia)}=?", VyrobokK, Dbf.porcis, Operacia), False, "", Nothing)
+        VN = DajObjekt(Of tVykonovaNorma)(uow, CriteriaOperator.Parse($"{NameOf(tVykonovaNorma.Vyrobok)}=? and {NameOf(tVykonovaNorma.iPoradieRiadku)}=? and {NameOf(tVykonovaNorma.Operacia)}=?", VyrobokK, Dbf.porcis, Operacia), False, "", Nothing)
 
         If VN Is Nothing Then
             VN = New tVykonovaNorma(uow)
             lOrginalOID.PridelVlastnikaZaznamu(VN)
             VN.Vyrobok = VyrobokK
             VN.Operacia = Operacia
-            VN.PoradoveCislo = Dbf.porcis
+            VN.iPoradieRiadku = Dbf.porcis
         End If
 
         VN.Nazov = Dbf.poznamkax
@@ -450,7 +450,7 @@ Partial Public Class ImportVfpFENREVEL
         Dim VyrPrikaz As ProductionOrder = uow.FindObject(Of ProductionOrder)(CriteriaOperator.Parse($"{NameOf(ProductionOrder.Cislo)} = ?", Dbf.vyrprikaz))
 
         'OperaciaVN = (operation performed according to VykNorm 
-        Dim OperaciaVN As tVykonovaNorma = DajObjekt(Of tVykonovaNorma)(uow, CriteriaOperator.Parse($"{NameOf(tVykonovaNorma.Vyrobok)} = ? and {NameOf(tVykonovaNorma.Operacia)}.Kod = ? and {NameOf(tVykonovaNorma.PoradoveCislo)} = ?", Vyrobok, Dbf.cope, Dbf.porcislo), False, "", Nothing)
+        Dim OperaciaVN As tVykonovaNorma = DajObjekt(Of tVykonovaNorma)(uow, CriteriaOperator.Parse($"{NameOf(tVykonovaNorma.Vyrobok)} = ? and {NameOf(tVykonovaNorma.Operacia)}.Kod = ? and {NameOf(tVykonovaNorma.iPoradieRiadku)} = ?", Vyrobok, Dbf.cope, Dbf.porcislo), False, "", Nothing)
         ' Falls back to any norm of the product with that operation code, ignoring porcislo.
         If OperaciaVN Is Nothing Then
             OperaciaVN = DajObjekt(Of tVykonovaNorma)(uow, CriteriaOperator.Parse($"{NameOf(tVykonovaNorma.Vyrobok)} = ? and {NameOf(tVykonovaNorma.Operacia)}.Kod = ?", Vyrobok, Dbf.cope), False, "", Nothing)

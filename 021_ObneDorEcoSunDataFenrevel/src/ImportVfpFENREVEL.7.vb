@@ -74,7 +74,7 @@ Partial Public Class ImportVfpFENREVEL
     ''' into a tDokladOVPFD. Without a helper the row is skipped.
     ''' </summary>
     Private Sub ImportObjednavka(ByVal row As DataRow, ByVal uow As UnitOfWorkEcoSun, ImportHelper As DbfImportHelper)
-        Dim lTpoh As MovementType = MovementType.PonukaObv
+        Dim lTpoh As MovementType = MovementType.CD
         If ImportHelper IsNot Nothing Then
             lTpoh = ImportHelper.Tpoh
         Else
@@ -92,9 +92,9 @@ Partial Public Class ImportVfpFENREVEL
         If Not String.IsNullOrEmpty(Doklad.cenpo) Then
             Select Case lTpoh
                 Case MovementType.VE
-                    ImportCenovaPonuka(MovementType.PonukaOdb, Doklad, uow, ImportHelper)
+                    ImportCenovaPonuka(MovementType.CP, Doklad, uow, ImportHelper)
                 Case MovementType.PE
-                    ImportCenovaPonuka(MovementType.PonukaObv, Doklad, uow, ImportHelper)
+                    ImportCenovaPonuka(MovementType.CD, Doklad, uow, ImportHelper)
             End Select
 
             If Not Convert.ToBoolean(Doklad.pf) Then
@@ -205,7 +205,7 @@ Partial Public Class ImportVfpFENREVEL
             lcriteria = CriteriaOperator.Parse("z_r1=?", z_r1)
             lorg = DajObjekt(Of tOrganizacia)(uow, lcriteria, False, "", Nothing)
             If lorg Is Nothing Then
-                DbfImportDodod(ImportModeDdod.Firmy, z_r1, Not String.IsNullOrEmpty(Rok))
+                DbfImportDodod(ImportModeDdod.OasisDododFullPovolene, z_r1, Not String.IsNullOrEmpty(Rok))
                 lorg = DajObjekt(Of tOrganizacia)(uow, lcriteria, False, "", Nothing)
             End If
             If lorg IsNot Nothing Then

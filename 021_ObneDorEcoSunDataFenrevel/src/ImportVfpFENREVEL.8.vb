@@ -15,7 +15,7 @@ Partial Public Class ImportVfpFENREVEL
     ''' missing document type sets PrerusenyImport and skips the save and the commit.
     ''' </summary>
     Private Sub ImportCenovaPonuka(in_tpoh As MovementType, VfpDokladOBJ As ObneDor.EcoSun.Dbf.Import.Objednavky, uow As UnitOfWorkEcoSun, ImportHelper As ImportVfp.DbfImportHelper)
-        If in_tpoh <> MovementType.ODT AndAlso in_tpoh <> MovementType.OVT Then
+        If in_tpoh <> MovementType.CP AndAlso in_tpoh <> MovementType.CD Then
             Exit Sub
         End If
 
@@ -28,21 +28,21 @@ Partial Public Class ImportVfpFENREVEL
 
         Dim zaz_hov = VfpDokladOBJ.zaz_hov
         Dim _doklad As tDokladCPCD = Nothing
-        If STR_TYP_PREVODU = MovementType.ODT Then
+        If STR_TYP_PREVODU = MovementType.CP Then
 
             _doklad = uow.FindObject(Of tDokladCP)(CriteriaOperator.Parse("Zaz_hov=?", zaz_hov))
             If _doklad Is Nothing Then
                 _doklad = New tDokladCP(uow)
                 ' Only new documents get an owner assigned. Zodpovedny is later resolved from
                 ' that owner, so existing documents keep their responsible user.
-                _doklad.PridelVlastnikaZaznamu()
+                lOrginalOID.PridelVlastnikaZaznamu(_doklad)
                 JeNovyDoklad = True
             End If
-        ElseIf STR_TYP_PREVODU = MovementType.OVT Then
+        ElseIf STR_TYP_PREVODU = MovementType.CD Then
             _doklad = uow.FindObject(Of tDokladCD)(CriteriaOperator.Parse("Zaz_hov=?", zaz_hov))
             If _doklad Is Nothing Then
                 _doklad = New tDokladCD(uow)
-                _doklad.PridelVlastnikaZaznamu()
+                lOrginalOID.PridelVlastnikaZaznamu(_doklad)
                 JeNovyDoklad = True
             End If
         End If
@@ -54,7 +54,7 @@ Partial Public Class ImportVfpFENREVEL
         Dim typDokladu As tDokladTyp
 
 
-        If in_tpoh = MovementType.ODT Then
+        If in_tpoh = MovementType.CP Then
             Dim dokladCP = DirectCast(_doklad, tDokladCP)
             Dim objd = DirectCast(VfpDokladOBJ, Objd)
             dokladCP.Datum = objd.datum_v
@@ -63,7 +63,7 @@ Partial Public Class ImportVfpFENREVEL
             dokladCP.VS_OBJ = objd.vs_cobj
             ZapisPoznamku("Poznamka", _doklad, objd.text1)
 
-        ElseIf in_tpoh = MovementType.OVT Then
+        ElseIf in_tpoh = MovementType.CD Then
             Dim objv = DirectCast(VfpDokladOBJ, Objv)
             Dim dokladCD = DirectCast(_doklad, tDokladCD)
             dokladCD.Datum = objv.datum_v
@@ -103,7 +103,7 @@ Partial Public Class ImportVfpFENREVEL
             If VfpOrganizaciaOsoba Is Nothing Then
                 Dim cJedinecneKody As String
                 cJedinecneKody = firmaVfpIC
-                DbfImportDodod(ImportModeDdod.ImportVfpID, cJedinecneKody, String.IsNullOrEmpty(Rok) = False)
+                DbfImportDodod(ImportModeDdod.OasisDododFullPovolene, cJedinecneKody, String.IsNullOrEmpty(Rok) = False)
                 VfpOrganizaciaOsoba = DajObjekt(Of tOrganizacia)(uow, kriteriumVfpPl)
             End If
             If VfpOrganizaciaOsoba IsNot Nothing Then
@@ -118,7 +118,7 @@ Partial Public Class ImportVfpFENREVEL
 
         If Not String.IsNullOrEmpty(VfpDokladOBJ.p_ico) And _doklad.Organizacia IsNot Nothing Then
 
-            kriteriumVfpPl = CriteriaOperator.Parse(String.Format("{0}.Oid = ?  and {1} = ?", NameOf(tDokladFenrevelShop.Organizacia), NameOf(tOrganizaciaBase.IdPrevadzky)), _doklad.Organizacia.Oid, VfpDokladOBJ.p_ico)
+            kriteriumVfpPl = CriteriaOperator.Parse(String.Format("{0}.Oid = ?  and {1} = ?", NameOf(tDokladFenrevelShop.Organizacia), NameOf(tPrevadzka.IdPrevadzky)), _doklad.Organizacia.Oid, VfpDokladOBJ.p_ico)
 
             Dim Prevadzka = DajObjekt(Of tPrevadzka)(uow, kriteriumVfpPl)
 
@@ -148,7 +148,7 @@ Partial Public Class ImportVfpFENREVEL
         typDP = String.Empty
         suplementDP = String.Empty
 
-        If in_tpoh = MovementType.ODT Then
+        If in_tpoh = MovementType.CP Then
             typDP = "ODT"
             suplementDP = "XD"
             Dim vfpObjd = DirectCast(VfpDokladOBJ, Objd)
@@ -160,7 +160,7 @@ Partial Public Class ImportVfpFENREVEL
                 ' string, so 3.0 becomes "3". The account is searched under the own
                 ' organization, not the partner. The partner only has to exist for this branch
                 ' to run.
-                If IsEmpty(vfpObjd.bu) Then
+                If ExtensionsString.IsEmpty(vfpObjd.bu) Then
 
                     vfpIdUctu = "0"
                 Else
@@ -173,7 +173,7 @@ Partial Public Class ImportVfpFENREVEL
                 End If
 
             End If
-        ElseIf in_tpoh = MovementType.OVT Then
+        ElseIf in_tpoh = MovementType.CD Then
             typDP = "OVT"
             suplementDP = "XV"
             Dim vfpObjv = DirectCast(VfpDokladOBJ, Objv)
@@ -222,7 +222,7 @@ Partial Public Class ImportVfpFENREVEL
         vfptyp = VfpDokladOBJ.typ
 
 
-        If IsEmpty(vfptyp) Then
+        If ExtensionsString.IsEmpty(vfptyp) Then
             vfptyp = typDP
         End If
 
@@ -248,9 +248,9 @@ Partial Public Class ImportVfpFENREVEL
             End If
 
             If VfpDokladOBJ.zah_menp = 3 Then
-                If in_tpoh = MovementType.ODT Then
+                If in_tpoh = MovementType.CP Then
                     vfptyp = "ODZ"
-                ElseIf in_tpoh = MovementType.OVT Then
+                ElseIf in_tpoh = MovementType.CD Then
                     vfptyp = "OVZ"
                 End If
 

@@ -26,7 +26,7 @@ Partial Public Class ImportVfpFENREVEL
 	Public Sub ImportDoklad(ByVal row As DataRow, uow As UnitOfWorkEcoSun, ImportHelper As ImportVfp.DbfImportHelper)
 
 		ImportDododVsetky = True
-		Dim Tpoh As MovementType = MovementType.nn
+		Dim Tpoh As MovementType = MovementType.ALL
 		If ImportHelper IsNot Nothing Then
 			Tpoh = ImportHelper.Tpoh
 		Else
@@ -272,11 +272,11 @@ Partial Public Class ImportVfpFENREVEL
 					kod = "200-Z" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL
 
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber <> 0 Then
 					kod = "201-200" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber = 0 Then
 					kod = "201-200" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 
@@ -299,11 +299,11 @@ Partial Public Class ImportVfpFENREVEL
 					kod = "202-Z" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL
 
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber <> 0 Then
 					kod = "201-202" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber = 0 Then
 					kod = "201-202" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 
@@ -324,14 +324,14 @@ Partial Public Class ImportVfpFENREVEL
 					If typDokl IsNot Nothing Then
 						oExterny.Typ = typDokl
 					End If
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber <> 0 Then
 					typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", "201-215"))
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 					If typDokl IsNot Nothing Then
 						oExterny.Typ = typDokl
 					End If
 
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber = 0 Then
 					typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", "201-215"))
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 					If typDokl IsNot Nothing Then
@@ -356,11 +356,11 @@ Partial Public Class ImportVfpFENREVEL
 					kod = "217-Z" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL
 
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber <> 0 Then
 					kod = "201-217" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber = 0 Then
 					kod = "201-217" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 
@@ -383,11 +383,11 @@ Partial Public Class ImportVfpFENREVEL
 					kod = "102-Z" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL
 
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber <> 0 Then
 					kod = "101-102" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber = 0 Then
 					kod = "101-102" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 
@@ -410,11 +410,11 @@ Partial Public Class ImportVfpFENREVEL
 					kod = "100-Z" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL
 
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber <> 0 Then
 					kod = "101-100" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber = 0 Then
 					kod = "101-100" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 
@@ -434,14 +434,14 @@ Partial Public Class ImportVfpFENREVEL
 					If typDokl IsNot Nothing Then
 						oExterny.Typ = typDokl
 					End If
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber <> 0 Then
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 					typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", "101-115"))
 					If typDokl IsNot Nothing Then
 						oExterny.Typ = typDokl
 					End If
 
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber = 0 Then
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 					typDokl = uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse("Kod=?", "101-115"))
 					If typDokl IsNot Nothing Then
@@ -467,11 +467,11 @@ Partial Public Class ImportVfpFENREVEL
 					kod = "117-Z" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernyDL
 
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber <> 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber <> 0 Then
 					kod = "101-117" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.ZbernaFA
 
-				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDoklad.ciszber = 0 Then
+				ElseIf vfpDoklad.cisdok1 = 0 And vfpDoklad.cisdok <> 0 And vfpDokladExterny.ciszber = 0 Then
 					kod = "101-117" & typoveCislo
 					oExterny.TypZbernehoDokladu = eTypZbernyDoklad.Doklad
 
@@ -611,7 +611,7 @@ Partial Public Class ImportVfpFENREVEL
 				If org Is Nothing Then
 					' A missing organization is imported once from the DBF and then looked up
 					' again.
-					DbfImportDodod(ImportVfpEcosun.ImportModeDdod.Org, oId, Not String.IsNullOrEmpty(Rok))
+					DbfImportDodod(ImportVfpEcosun.ImportModeDdod.OasisDododFullPovolene, oId, Not String.IsNullOrEmpty(Rok))
 
 					org = DajObjekt(Of tOrganizacia)(uow, criteria, False)
 				End If

@@ -62,7 +62,7 @@ Partial Public Class ImportVfpFENREVEL
         ' read is skipped.
         If FenrevelObneDorCesta.IsEmpty Then
             Dim ImportHelper = New DbfImportHelper
-            Dim parN As New ImpNetRozne With {.CoRobim = eImpNetRozne.ZistiCestuObnedorRok}
+            Dim parN As New ImpNetRozne With {.CoRobim = eImpNetRozne.par_sys}
             ImportHelper.Parametre = parN
             ImportDbf(FenrevelCestaCisel, "par_sys.dbf", GetType(ImpNetRozne), String.Empty, ImportHelper, Nothing, False, False)
             FenrevelObneDorCesta = DirectCast(ImportHelper.Parametre, ImpNetRozne).NavratText
@@ -236,7 +236,7 @@ Partial Public Class ImportVfpFENREVEL
 
     Public Overrides Sub ImportLicenciiPocet()
         Dim ImportHelper = New DbfImportHelper
-        Dim parN As New ImpNetRozne With {.CoRobim = eImpNetRozne.ImportLicPocet}
+        Dim parN As New ImpNetRozne With {.CoRobim = eImpNetRozne.kluc}
         ImportHelper.Parametre = parN
 
         ' The licence count is read through ImpNetRozne from kluc.lic, not from a DBF table.
@@ -472,8 +472,8 @@ Partial Public Class ImportVfpFENREVEL
         ImportFenrevelParDokladov("par_vi", MovementType.VI)
         ImportFenrevelParDokladov("par_pe", MovementType.PE)
         ImportFenrevelParDokladov("par_pi", MovementType.PI)
-        ImportFenrevelParDokladov("par_od", MovementType.OJ)
-        ImportFenrevelParDokladov("par_ov", MovementType.OZ)
+        ImportFenrevelParDokladov("par_od", MovementType.OD_PFV)
+        ImportFenrevelParDokladov("par_ov", MovementType.OV_PFD)
     End Sub
 
     Private Sub DbfImportFenrevelObjednavok(importHelper As DbfImportHelper)
@@ -492,9 +492,9 @@ Partial Public Class ImportVfpFENREVEL
 
             ' Only OJ and OZ pick a file. Any other movement type imports nothing.
             Select Case importHelper.Tpoh
-                Case MovementType.OJ
+                Case MovementType.OD_PFV
                     ImportDbf(FenrevelCestaSuborRoot, "objd.dbf", GetType(OrderDocument), FiltrSql, importHelper, Nothing, False, False)
-                Case MovementType.OZ
+                Case MovementType.OV_PFD
                     ImportDbf(FenrevelCestaSuborRoot, "objV.dbf", GetType(tDokladOVPFD), FiltrSql, importHelper, Nothing, False, False)
             End Select
         End If
@@ -534,7 +534,7 @@ Partial Public Class ImportVfpFENREVEL
 
     Private Sub ImportSadziebDPH()
 
-        Dim parN As New ImpNetRozne With {.CoRobim = eImpNetRozne.ImportInstalSadzbyDPH}
+        Dim parN As New ImpNetRozne With {.CoRobim = eImpNetRozne.instal}
 
         parN.Cislo1 = 23
         ImportInstalSadzbyDPH(parN)

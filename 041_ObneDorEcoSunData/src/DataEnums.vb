@@ -284,6 +284,10 @@ Public Enum eCharakterKarty
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> JCD = 40
     <System.ComponentModel.Browsable(False)> Sluzba = 41
+    ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden (values clear of the end, where other helpers add)
+    <System.ComponentModel.Browsable(False)> EkoPoplatky = 70
+    <System.ComponentModel.Browsable(False)> Kaucie = 71
+    <System.ComponentModel.Browsable(False)> VoucherKarta = 72
     <System.ComponentModel.Browsable(False)> kskcVlastnySortiment = 42
     <System.ComponentModel.Browsable(False)> kskcVlastnyvyrobok = 43
     ' s14g002l: names of the other data version the catalogue-card side (002 SpolfunOasis: service items) uses
@@ -498,6 +502,8 @@ Public Enum eCenaKomponentu 'Fenrevel_TovarKomp POLE CenaTriedy
     <Description("Nákupná cena s ON")> Nákupná_cena_s_ON = 40
     ' s14g002j: the other data version's price kind 002's EditKartaKomponent offers for raw materials and external services
     <Browsable(False)> <Description("Ambulantná cena")> AmbulantnaCena = 70
+    ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden: VFP's component price code 1 (the last price)
+    <Browsable(False)> <Description("Posledná cena")> Posledna = 80
 End Enum
 
 ''' <summary>
@@ -592,6 +598,9 @@ Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu
     ' s17g002w: names of the other version 002's shop sale windows use; hidden, next free values
     <System.ComponentModel.Browsable(False)> Komentar = 117
     <System.ComponentModel.Browsable(False)> SkladovyPodIndex = 118
+    ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden
+    <System.ComponentModel.Browsable(False)> Faktura = 130
+    <System.ComponentModel.Browsable(False)> ZaokruhlenieKDph = 131
 End Enum
 
 ''' <summary>
@@ -619,6 +628,9 @@ Public Enum eCharakterPolozkyDph
     <Description("Vystavená FA daňová záloha")> VystavenaFaDaZaloha = 120
     ' s15g002p: the other data version's VAT-line kind 002's ImportIneXmlEcosunPE gives its base corrections
     <Description("Korekcia základov")> <System.ComponentModel.Browsable(False)> KorekciaZakladov = 130
+    ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden
+    <System.ComponentModel.Browsable(False)> KorekciaDoklad = 150
+    <System.ComponentModel.Browsable(False)> VfpCmCelkom = 151
 End Enum
 
 #End Region

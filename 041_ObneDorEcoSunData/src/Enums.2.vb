@@ -18,6 +18,8 @@ Public Enum eFunkciaMJ
     ''' </summary>
     Krát = 1
     Deleno = -1
+    ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden: an unset function
+    <System.ComponentModel.Browsable(False)> Nedefinovana = 0
 End Enum
 ''' <summary> Smer účtovných prípadov podľa príjem/výdaj </summary>
 Public Enum eJUPV
@@ -219,6 +221,8 @@ Public Enum eFormaUhrady
     <Description("Prevod vopred")> cPrevod_vopred = 114
     ' s13g021c: the Obrirex web order import (021 ImportXMLWebObjObrirex) gives it to payment id "OS"
     <Browsable(False)> <Description("Zahraničná")> Zahranicna = 115
+    ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden: VFP's payment code IP
+    <Browsable(False)> <Description("Import salda")> ImportSaldo = 180
     ' s14g002k: names of the other data version (002 ExportToXmlMRP eBezUhrady/eSlozenka, ExportToXmlPohoda Koncept/Postova_poukazka: the 'draft' and 'postal' payment types)
     <Browsable(False)> <Description("Bez úhrady")> eBezUhrady = 170
     <Browsable(False)> <Description("Složenka")> eSlozenka = 171
@@ -521,6 +525,8 @@ Public Enum eDphVypocet
     <Browsable(False)> Evidencny = 170
     ' s15g002p: the other data version's VAT method 002's ImportIneXmlEcosunPE gives imported receipts
     <Browsable(False)> <Description("Koncová cena")> KoncovaCena = 110
+    ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden
+    <Browsable(False)> NadZakladnouZnizenouSadzbou = 180
 End Enum
 
 Public Enum eDmvZmenaSadzbyPreKategoriu

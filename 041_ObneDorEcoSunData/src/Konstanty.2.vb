@@ -261,6 +261,8 @@ Public Enum eTypZbernyDoklad
     <System.ComponentModel.Browsable(False)> ZberVoVŠeobecný = 71
     <System.ComponentModel.Browsable(False)> Pevny = 72
     <System.ComponentModel.Browsable(False)> VP = 73
+    ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden
+    <System.ComponentModel.Browsable(False)> PokladnicnyDoklad = 80
 End Enum
 
 Public Enum eTypZbernaPolozka
@@ -1209,6 +1211,13 @@ Public Enum eTypKarty
     ' s14g002j: card kinds of the other data version 002's EditKartaKomponent names (the ambulant price is offered for them)
     <System.ComponentModel.Browsable(False)> Surovina = 70
     <System.ComponentModel.Browsable(False)> ExterneSluzby = 71
+    ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden (values clear of the end, where other helpers add)
+    <System.ComponentModel.Browsable(False)> Motorova = 180
+    <System.ComponentModel.Browsable(False)> Vozidlo = 181
+    <System.ComponentModel.Browsable(False)> EkoPoplatky = 182
+    <System.ComponentModel.Browsable(False)> Kaucie = 183
+    <System.ComponentModel.Browsable(False)> Lubovolna = 184
+    <System.ComponentModel.Browsable(False)> Vyrobok = 185
     ' s14g002k: names of the other data version 002's ExportToXmlOrionVEF sorts item lines by (services, note lines)
     <System.ComponentModel.Browsable(False)> Sluzba = 170
     <System.ComponentModel.Browsable(False)> SluzbaVV = 171

@@ -346,6 +346,8 @@ Public Class tCennik
         ' s16g002s: the other version's basic and unset list characters (002 EditCennik's defaults for a new list)
         <System.ComponentModel.Browsable(False)> Zakladny = 21
         <System.ComponentModel.Browsable(False)> Nezadany = 22
+        ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden: price lists read from VFP's ind_zozn
+        <System.ComponentModel.Browsable(False)> EShop = 30
     End Enum
 
     ''' <summary>
@@ -375,6 +377,8 @@ Public Class tCennik
         ' s16g002s: 002 EditCennik: a new list's unset validity (0, which matches no other member) and the validity it then gets
         <System.ComponentModel.Browsable(False)> BezDefinovanejPlatnosti = 0
         <System.ComponentModel.Browsable(False)> ustVSklade = 4
+        ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden: VFP's validity code 2 (from DatumOd on)
+        <System.ComponentModel.Browsable(False)> Rozsirujuca = 10
     End Enum
 
     Public Enum eHladina

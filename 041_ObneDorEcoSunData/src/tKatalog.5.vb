@@ -412,6 +412,9 @@ Partial Public Class tKatalog : Inherits XpoEcoSunStav : Implements IOasisCeny, 
         ' s15g002q: the other data version's project card and recommended-catalogue-number variant (002 FormGenerovanieObjednavokZasoby, LorreRex)
         <System.ComponentModel.Browsable(False)> H_Projektu = 11
         <System.ComponentModel.Browsable(False)> N_doporucajuce_katalogove_cislo = 12
+        ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden: catalogue cards split by sub-warehouse
+        <System.ComponentModel.Browsable(False)> KatalogovaPodskladova = 20
+        <System.ComponentModel.Browsable(False)> Podskladova = 21
     End Enum
 
     ''' <summary>

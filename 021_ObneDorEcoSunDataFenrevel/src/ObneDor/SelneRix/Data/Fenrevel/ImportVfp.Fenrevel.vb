@@ -9,10 +9,7 @@ Namespace Global.ObneDor.EcoSun.Data.Fenrevel
     Partial Public Class ImportVfpFENREVEL
         Inherits ImportVfpSelnerix
 
-        ''' <summary>
-        ''' Zoznam objektov, ktore su uz pridelene a tak ich nebudem viacej pridelovat
-        ''' </summary>
-        Public ZoznamObjektov As Dictionary(Of String, String)
+        ' ZoznamObjektov is declared (with New) in ImportVfpFENREVEL.vb
 
 #Const zap298 = 1
 #If zap298 Then
@@ -77,7 +74,7 @@ Namespace Global.ObneDor.EcoSun.Data.Fenrevel
             ' If the number is not found, the warehouse is looked up through the original-OID
             ' record before a new one is created.
             If Sklad Is Nothing Then
-                Dim lNovy As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.Sklad, FENREVEL.sklad, SkladOid)
+                Dim lNovy As Boolean = lOrginalOID.GetOidOrginal(uow, OriginalOID.HladaneSkupiny.SKLA, FENREVEL.sklad, SkladOid)
                 Sklad = lOrginalOID.GetObjectByKey(Of tSklad)(uow, SkladOid)
             End If
 

@@ -56,8 +56,8 @@ Namespace Global.ObneDor.EcoSun.Data.Fenrevel
             Dim lPolozka As SalesItem
             Dim lKarta As tKarta
 
-            If Me.UowPol(pUow).ContainsKey(lRok) Then
-                Dim lQuery As DevExpress.Xpo.XPQuery(Of SalesItem) = New DevExpress.Xpo.XPQuery(Of SalesItem)(Me.UowPol(pUow)(lRok))
+            If Me.ZoznamUowPoRokoch(pUow).ContainsKey(lRok) Then
+                Dim lQuery As DevExpress.Xpo.XPQuery(Of SalesItem) = New DevExpress.Xpo.XPQuery(Of SalesItem)(Me.ZoznamUowPoRokoch(pUow)(lRok))
                 lPolozky = (From pol In lQuery
                             Where pol.Zaznam = lDbfVyrCis.zaznam And pol.Zaz_hpr = lDbfVyrCis.zaz_hpr
                             Select pol).ToList
@@ -91,9 +91,9 @@ Namespace Global.ObneDor.EcoSun.Data.Fenrevel
                 ' The row's year has no loaded unit of work, so the card is looked up in the
                 ' highest year key instead. Keys are compared as strings, which matches numeric
                 ' order for four-digit years.
-                lCurrentRok = (From x In Me.UowPol(pUow) Select x.Key).Max.ToString
-                lKarta = Me.UowPol(pUow)(lCurrentRok).FindObject(Of tKarta)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("({0}.{1} = ?) And ({2}.{3} = ?)", NameOf(tKarta.Sklad), NameOf(tSklad.Cislo),
-                                                                                                             NameOf(tKarta.Katalog), NameOf(tPolozkaKatalogu.Z_cmat)),
+                lCurrentRok = (From x In Me.ZoznamUowPoRokoch(pUow) Select x.Key).Max.ToString
+                lKarta = Me.ZoznamUowPoRokoch(pUow)(lCurrentRok).FindObject(Of tKarta)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("({0}.{1} = ?) And ({2}.{3} = ?)", NameOf(tKarta.Sklad), NameOf(tSklad.Cislo),
+                                                                                                             NameOf(tKarta.Katalog), NameOf(tKatalog.Z_cmat)),
                                                                                                        lDbfVyrCis.sklad, lDbfVyrCis.z_cmat))
                 If lKarta IsNot Nothing Then
                     pVyrCis.KartaOid = lKarta.Oid
