@@ -356,11 +356,11 @@ Partial Public Class ImportVfpFENREVEL
         ' For invoices it stores the legacy VAT row reference. For invoices and receipt orders,
         ' marker "3" sets SdsPoslane, but only when the document's own movement type matches the
         ' helper's.
-        If tpoh = MovementType.eTpohFS Then
+        If tpoh = MovementType.VE Then
             Dim dokladFS As tDokladPEVE = ImportHelper.DokladFS
             dokladFS.VfpDphRiadok = DphDBF.riadok
             If DphDBF.spv = "3" Then
-                If dokladFS.Tpoh = MovementType.eTpohFS Then dokladFS.SdsPoslane = True
+                If dokladFS.Tpoh = MovementType.VE Then dokladFS.SdsPoslane = True
             End If
         End If
 
