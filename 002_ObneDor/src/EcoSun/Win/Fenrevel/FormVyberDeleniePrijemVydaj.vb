@@ -33,7 +33,7 @@ Public Class FormVyberDeleniePrijemVydaj
 			Text = "Výber expedície pre generovanie DL"
 			' A null Neplatny counts as valid, so only types explicitly marked invalid are left
 			' out.
-			criteria = CriteriaOperator.Parse("TypPohybu.Tpoh=? AND (isnull(Neplatny) OR Neplatny = False)", eTpoh.Vydajka)
+			criteria = CriteriaOperator.Parse("TypPohybu.Tpoh=? AND (isnull(Neplatny) OR Neplatny = False)", eTpoh.VE)
 			layTypDokladuPI.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 			layTypDokladuVI.Text = "Typ dokladu DL"
 			lblInfo.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never

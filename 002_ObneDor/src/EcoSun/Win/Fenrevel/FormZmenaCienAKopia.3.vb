@@ -19,11 +19,11 @@ Partial Public Class FormZmenaCienAKopia
     ''' </summary>
     Private Function Zdola(CharakterCennika As tCennik.eCharakterCennika, ZachovatCeny As eZachovatCeny) As Boolean
         If Not ZmenaSadzbyDPH Then
-            Return CharakterCennika = tCennik.eCharakterCennika.Zdola
+            Return CharakterCennika = tCennik.eCharakterCennika.Veľkoobchodný
         Else
             Select Case ZachovatCeny
                 Case eZachovatCeny.PodlaNastavenia
-                    Return CharakterCennika = tCennik.eCharakterCennika.Zdola
+                    Return CharakterCennika = tCennik.eCharakterCennika.Veľkoobchodný
                 Case eZachovatCeny.BezDPH
                     Return True
                 Case eZachovatCeny.SDPH
@@ -52,8 +52,8 @@ Partial Public Class FormZmenaCienAKopia
             ' outside DatumOd..DatumDo. Now.Date with yyyy-MM-dd drops the time part, so the
             ' comparison is by day only.
             Dim AktualnyCennik As String = String.Format("(Platnost = {0} OR (Platnost = {1} AND (DatumOd > '{2}' OR DatumDo < '{2}')))",
-                CInt(tCennik.ePlatnost.Cennik_nie_je_v_platnosti),
-                CInt(tCennik.ePlatnost.Cennik_s_platnostou_OD_DO),
+                CInt(tCennik.ePlatnost.Neplatný),
+                CInt(tCennik.ePlatnost.Platný_Od_Do),
                 Now.Date.ToString("yyyy-MM-dd")
             )
             ' Setting GCRecord is XPO's deferred-deletion marker, so rows are hidden from XPO
@@ -94,7 +94,7 @@ Partial Public Class FormZmenaCienAKopia
         End Select
         ' CInt of a Nothing EditValue gives 0. That happens after the original list's validity is
         ' cleared.
-        If CInt(senderControl.EditValue) <> CInt(tCennik.ePlatnost.Cennik_s_platnostou_OD_DO) Then
+        If CInt(senderControl.EditValue) <> CInt(tCennik.ePlatnost.Platný_Od_Do) Then
             ZmenitPlatnost.SetVisibility(False, False)
         Else
             ZmenitPlatnost.SetVisibility(True, True)
@@ -164,7 +164,7 @@ Partial Public Class FormZmenaCienAKopia
         If vybranyTypZmeny = eZmenaCeny.Na_hodnotu Then
             Return (False, 0)
         End If
-        If hladina = eCenovaHladina_SCennikom.Zaklad Then
+        If hladina = eCenovaHladina_SCennikom.Nemeniť_cenovú_hladinu Then
             Return (False, 0)
         End If
         Return (True, CInt(hladina))

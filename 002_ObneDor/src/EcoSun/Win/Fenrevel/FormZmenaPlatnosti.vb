@@ -59,13 +59,13 @@ Public Class FormZmenaPlatnosti
 
         ' An empty date editor converts to the default Date, so comparing with Nothing catches a
         ' missing start or end.
-        If lPlatnost = Data.tCennik.ePlatnost.Platna AndAlso (lDatumOd = Nothing OrElse lDatumDo = Nothing) Then
+        If lPlatnost = Data.tCennik.ePlatnost.Platný_Od_Do AndAlso (lDatumOd = Nothing OrElse lDatumDo = Nothing) Then
             Fw.Win.Info.Zakaz("Dátumy musia byť vyplnené")
             Return
         End If
 
         ' Only a start after the end is rejected; the same day for both passes.
-        If lPlatnost = Data.tCennik.ePlatnost.Platna AndAlso (lDatumOd > lDatumDo) Then
+        If lPlatnost = Data.tCennik.ePlatnost.Platný_Od_Do AndAlso (lDatumOd > lDatumDo) Then
             Fw.Win.Info.Zakaz("Dátum konca musí byť väčší ako dátum začiatku")
             Return
         End If
@@ -82,7 +82,7 @@ Public Class FormZmenaPlatnosti
 
             For Each Polozka In lZoznamVybrateRadky
                 Polozka.Platnost = lPlatnost
-                If lPlatnost = Data.tCennik.ePlatnost.Platna Then
+                If lPlatnost = Data.tCennik.ePlatnost.Platný_Od_Do Then
                     Polozka.DatumOd = lDatumOd
                     Polozka.DatumDo = lDatumDo
                 Else
@@ -140,8 +140,8 @@ Public Class FormZmenaPlatnosti
 
     Private Sub BImageComboBoxEditPlatnost_EditValueChanged(sender As Object, e As EventArgs) Handles BImageComboBoxEditPlatnost.EditValueChanged
         ' The date fields are shown only for Platna; save ignores them otherwise.
-        LayoutPlatnyOd.ContentVisible = CType(BImageComboBoxEditPlatnost.EditValue, Data.tCennik.ePlatnost) = Data.tCennik.ePlatnost.Platna
-        LayPlatnyDo.ContentVisible = CType(BImageComboBoxEditPlatnost.EditValue, Data.tCennik.ePlatnost) = Data.tCennik.ePlatnost.Platna
+        LayoutPlatnyOd.ContentVisible = CType(BImageComboBoxEditPlatnost.EditValue, Data.tCennik.ePlatnost) = Data.tCennik.ePlatnost.Platný_Od_Do
+        LayPlatnyDo.ContentVisible = CType(BImageComboBoxEditPlatnost.EditValue, Data.tCennik.ePlatnost) = Data.tCennik.ePlatnost.Platný_Od_Do
     End Sub
 End Class
 End Namespace

@@ -43,22 +43,22 @@ Public Class uPanelGridPolFS
                 ' FV and FD both test the FA flag and differ only by Tpoh (FIS or FOS). Internal
                 ' issues and receipts are matched on DL only.
                 If kluc = "FV" Then
-                    CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladFS.Tpoh=? and DokladFS.FA=true", eTpoh.FIS))
+                    CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladFS.Tpoh=? and DokladFS.FA=true", eTpoh.VE))
                 End If
                 If kluc = "VE" Then
-                    CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladFS.Tpoh=? and DokladFS.DL=true", eTpoh.FIS))
+                    CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladFS.Tpoh=? and DokladFS.DL=true", eTpoh.VE))
                 End If
                 If kluc = "FD" Then
-                    CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladFS.Tpoh=? and DokladFS.FA=true", eTpoh.FOS))
+                    CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladFS.Tpoh=? and DokladFS.FA=true", eTpoh.PE))
                 End If
                 If kluc = "PE" Then
-                    CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladFS.Tpoh=? and DokladFS.DL=true", eTpoh.FOS))
+                    CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladFS.Tpoh=? and DokladFS.DL=true", eTpoh.PE))
                 End If
                 If kluc = "VI" Then
-                    CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladFS.Tpoh=? and DokladFS.DL=true", eTpoh.VIN))
+                    CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladFS.Tpoh=? and DokladFS.DL=true", eTpoh.VI))
                 End If
                 If kluc = "PI" Then
-                    CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladFS.Tpoh=? and DokladFS.DL=true", eTpoh.PIN))
+                    CriteriaVyber = CriteriaOperator.Or(CriteriaVyber, CriteriaOperator.Parse("DokladFS.Tpoh=? and DokladFS.DL=true", eTpoh.PI))
                 End If
             Next
 
@@ -106,7 +106,7 @@ Public Class uPanelGridPolFS
                 Zoznam.Add(jedenriadok)
 
 
-                cfvystavené = CriteriaOperator.Parse("DokladFS.Tpoh=?", eTpoh.FIS)
+                cfvystavené = CriteriaOperator.Parse("DokladFS.Tpoh=?", eTpoh.VE)
                 defaultCriteria = DoplnCriteria(defaultCriteria, cfvystavené)
             End If
             If pridatpe = True Then
@@ -120,7 +120,7 @@ Public Class uPanelGridPolFS
                 jedenriadok.Tag = "PE"
                 Zoznam.Add(jedenriadok)
 
-                cdosle = CriteriaOperator.Parse("DokladFS.Tpoh=?", eTpoh.FOS)
+                cdosle = CriteriaOperator.Parse("DokladFS.Tpoh=?", eTpoh.PE)
 
                 defaultCriteria = DoplnCriteria(defaultCriteria, cdosle)
             End If
@@ -131,7 +131,7 @@ Public Class uPanelGridPolFS
                 jedenriadok.Tag = "VI"
                 Zoznam.Add(jedenriadok)
 
-                cinterné = CriteriaOperator.Parse("DokladFS.Tpoh=?", eTpoh.VIN)
+                cinterné = CriteriaOperator.Parse("DokladFS.Tpoh=?", eTpoh.VI)
                 defaultCriteria = DoplnCriteria(defaultCriteria, cinterné)
             End If
 
@@ -141,7 +141,7 @@ Public Class uPanelGridPolFS
                 jedenriadok.Tag = "PI"
                 Zoznam.Add(jedenriadok)
 
-                cinterné1 = CriteriaOperator.Parse("DokladFS.Tpoh=?", eTpoh.PIN)
+                cinterné1 = CriteriaOperator.Parse("DokladFS.Tpoh=?", eTpoh.PI)
                 defaultCriteria = DoplnCriteria(defaultCriteria, cinterné1)
             End If
         End Sub

@@ -413,7 +413,7 @@ Public Class uPanelGridRallevikPlanVyroby
         Dim prirovka As Integer = 0
 
         For Each plan In plany
-            If plan.Charakter = tRallevikPlanVyroby.eCharakter.Hlavny Then
+            If plan.Charakter = tRallevikPlanVyroby.eCharakter.Vyrobok Then
                 prirovka += 1
                 plan.PrioritaDec = prirovka
             Else
@@ -443,7 +443,7 @@ Public Class uPanelGridRallevikPlanVyroby
         AplikaciaWin.WaitCursorStart()
         ' Pass 1 fills in semi-finished parts for main plans only. Its result is committed before
         ' pass 2 re-queries.
-        Dim planyHlavne As List(Of tRallevikPlanVyroby) = (From p As tRallevikPlanVyroby In New XPQuery(Of tRallevikPlanVyroby)(Uow) Where p.Charakter = tRallevikPlanVyroby.eCharakter.Hlavny Order By p.PrioritaDec, p.Charakter).ToList
+        Dim planyHlavne As List(Of tRallevikPlanVyroby) = (From p As tRallevikPlanVyroby In New XPQuery(Of tRallevikPlanVyroby)(Uow) Where p.Charakter = tRallevikPlanVyroby.eCharakter.Vyrobok Order By p.PrioritaDec, p.Charakter).ToList
 
         AplikaciaWin.WaitCursorEnd()
         AplikaciaWin.ProgressBarInit("[1/3] Dopĺňanie polotovarov", planyHlavne.Count)
@@ -500,7 +500,7 @@ Public Class uPanelGridRallevikPlanVyroby
         AplikaciaWin.WaitCursorStart()
         ' Every plan that is not a main plan is deleted. A bulk update rebuilds the semi-finished
         ' ones in its first pass.
-        Dim plany As List(Of tRallevikPlanVyroby) = (From p As tRallevikPlanVyroby In New XPQuery(Of tRallevikPlanVyroby)(Uow) Where p.Charakter <> tRallevikPlanVyroby.eCharakter.Hlavny Order By p.PrioritaDec, p.Charakter).ToList
+        Dim plany As List(Of tRallevikPlanVyroby) = (From p As tRallevikPlanVyroby In New XPQuery(Of tRallevikPlanVyroby)(Uow) Where p.Charakter <> tRallevikPlanVyroby.eCharakter.Vyrobok Order By p.PrioritaDec, p.Charakter).ToList
         AplikaciaWin.WaitCursorEnd()
         AplikaciaWin.ProgressBarInit("Odstraňovanie komponentov", plany.Count)
         Dim counter As Integer = 0
@@ -625,7 +625,7 @@ Public Class uPanelGridRallevikPlanVyroby
 
         ' Main and result rows are always kept. Component rows are dropped only when their
         ' shortage is 0.
-        If ibaChybajuce Then lRozpad = (From f As tRallevikPlanVyrobyRozpad In lRozpad Where Not (f.KusChyba = 0 AndAlso f.Charakter <> tRallevikPlanVyroby.eCharakter.Hlavny) OrElse f.Charakter = tRallevikPlanVyroby.eCharakter.Vysledok).ToList
+        If ibaChybajuce Then lRozpad = (From f As tRallevikPlanVyrobyRozpad In lRozpad Where Not (f.KusChyba = 0 AndAlso f.Charakter <> tRallevikPlanVyroby.eCharakter.Vyrobok) OrElse f.Charakter = tRallevikPlanVyroby.eCharakter.Polotovar).ToList
         If ibaAktualny Then
             ' The focused plan must appear in the breakdown. RozpadCore leaves out plans with
             ' Nebrat set, and First throws when nothing matches.
@@ -669,7 +669,7 @@ Public Class uPanelGridRallevikPlanVyroby
 
             With New tRallevikPlanVyrobyRozpad(lUow)
                 ' Only result rows point to their parent product; main rows get Nothing.
-                .HlavnyVyrobok = IIf(plan.Charakter = tRallevikPlanVyroby.eCharakter.Vysledok, plan.Vyrobok, Nothing)
+                .HlavnyVyrobok = IIf(plan.Charakter = tRallevikPlanVyroby.eCharakter.Polotovar, plan.Vyrobok, Nothing)
                 .AktObdobie = plan.AktualneObdobie
                 .Priorita = If(oznacene, plan.PrioritaDecOznacene, plan.PrioritaDec)
                 .PoradoveCislo = poradoveCislo
@@ -680,9 +680,9 @@ Public Class uPanelGridRallevikPlanVyroby
                 .SkladCislo = plan.SkladCislo
 
                 Select Case .Charakter
-                    Case tRallevikPlanVyroby.eCharakter.Hlavny
+                    Case tRallevikPlanVyroby.eCharakter.Vyrobok
                         .KusPotreba = If(oznacene, (plan.DynamickaPotrebaOznacene), plan.DynamickaPotreba)
-                    Case tRallevikPlanVyroby.eCharakter.Vysledok
+                    Case tRallevikPlanVyroby.eCharakter.Polotovar
                         .KohoKomponent = .HlavnyVyrobok
                         ' Available stock counts both what is on hand and what is in production.
                         .AktualnyStav = plan.AktualnyStav + plan.VoVyrobe
@@ -718,11 +718,11 @@ Public Class uPanelGridRallevikPlanVyroby
                     With New tRallevikPlanVyrobyRozpad(lUow)
                         ' Components of a result row belong to the parent product; components of a
                         ' main row belong to the plan itself.
-                        .HlavnyVyrobok = IIf(plan.Charakter = tRallevikPlanVyroby.eCharakter.Vysledok, plan.Vyrobok, plan)
+                        .HlavnyVyrobok = IIf(plan.Charakter = tRallevikPlanVyroby.eCharakter.Polotovar, plan.Vyrobok, plan)
                         .AktObdobie = plan.AktualneObdobie
                         .Priorita = If(oznacene, plan.PrioritaDecOznacene, plan.PrioritaDec)
                         .PoradoveCislo = poradoveCislo
-                        .Charakter = tRallevikPlanVyroby.eCharakter.Komponent
+                        .Charakter = tRallevikPlanVyroby.eCharakter.Surovina
                         .Karta = komp.Komponent
                         .KartaCislo = komp.Komponent.Katalog.Cislo
                         .KartaNazov = komp.Komponent.Katalog.Nazov

@@ -4,7 +4,7 @@ Imports System.Text.RegularExpressions
 Imports DevExpress.Xpo
 Imports DevExpress.XtraEditors.DXErrorProvider
 Imports ObneDor.SelneRix.Data
-Imports ObneDor.SelneRix.Data.tCennik
+Imports ObneDor.EcoSun.Data.tCennik
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Win
@@ -128,7 +128,7 @@ Partial Public Class FormZmenaCienAKopia
             ' dd.MM.yyyy" inside the brackets. Text outside brackets is kept, and inner double
             ' spaces are not collapsed.
             Dim poskladajNovyNazov = Function(staryNazov As String, pPlatnost As ePlatnost, pDatumOd As Date, pDatumDo As Date) As String
-                                         Dim platnostText As String = If(pPlatnost = ePlatnost.Od_do, String.Format("{0} - {1}", pDatumOd.ToString("dd.MM.yyyy"), pDatumDo.ToString("dd.MM.yyyy")), pPlatnost.ToString())
+                                         Dim platnostText As String = If(pPlatnost = ePlatnost.Platný_Od_Do, String.Format("{0} - {1}", pDatumOd.ToString("dd.MM.yyyy"), pDatumDo.ToString("dd.MM.yyyy")), pPlatnost.ToString())
                                          If staryNazov.Contains("(") AndAlso staryNazov.Contains(")") Then
                                              Dim regex As New Regex("\([^)]*\)")
                                              staryNazov = regex.Replace(staryNazov, String.Empty).Trim()
@@ -167,9 +167,9 @@ Partial Public Class FormZmenaCienAKopia
             ' With this option set, only lists valid today count as clash candidates: permanent
             ' ones, or a date range containing today with both ends inclusive.
             If vymazatStary Then
-                oldCennikyWidthNewName = (From c In oldCennikyWidthNewName Where c.Platnost = ePlatnost.Trvala OrElse (c.Platnost = ePlatnost.Od_do AndAlso c.DatumOd <= Now.Date AndAlso c.DatumDo >= Now.Date)).ToList()
+                oldCennikyWidthNewName = (From c In oldCennikyWidthNewName Where c.Platnost = ePlatnost.Platný OrElse (c.Platnost = ePlatnost.Platný_Od_Do AndAlso c.DatumOd <= Now.Date AndAlso c.DatumDo >= Now.Date)).ToList()
                 '11. 3. 2025 kvoli otvorenym nedokoncenym cennikom
-                If vymazatStaryCennik AndAlso staraPlatnost = ePlatnost.Ziadna_platnost Then
+                If vymazatStaryCennik AndAlso staraPlatnost = ePlatnost.Neplatný Then
                     oldCennikyWidthNewName = oldCennikyWidthNewName.Except(oznaceneCenniky).ToList()
                 End If
             End If
@@ -182,7 +182,7 @@ Partial Public Class FormZmenaCienAKopia
             If vymazatStaryCennik Then
                 ' Only Od_do also sets the dates; any other validity leaves DatumOd and DatumDo as
                 ' they were.
-                If staraPlatnost = ePlatnost.Od_do Then
+                If staraPlatnost = ePlatnost.Platný_Od_Do Then
                     Dim zmenitPlatnostPovodneho = Sub(povodnyCennik As tCennik)
                                                       povodnyCennik.Platnost = staraPlatnost
                                                       povodnyCennik.DatumOd = staraPlatnostOd
@@ -399,14 +399,14 @@ Partial Public Class FormZmenaCienAKopia
             If polozkacennika.pol.NazovCeny = "CenaBezDph" Then
                 ceneCBD = polozkacennika.p.CenaBezDph
                 ceneCD = polozkacennika.p.CenaDph
-                PrepoctyOasis.VypocitajCenyZdola(ceneCBD, ceneCD, polozkacennika.pol.DphSadzba, eCharakterCeny.Na_dolar, Uow.AplikaciaDataSelneRix.Nastavenia.GlobalOasis.ZaokruhleniePredajnychCien, False)
+                PrepoctyOasis.VypocitajCenyZdola(ceneCBD, ceneCD, polozkacennika.pol.DphSadzba, eCharakterCeny.Veľkoobchodná, Uow.AplikaciaDataSelneRix.Nastavenia.GlobalOasis.ZaokruhleniePredajnychCien, False)
                 polozkacennika.p.CenaDph = ceneCD
                 polozkacennika.p.CenaBezDph = ceneCBD
 
             Else
                 ceneCBD = polozkacennika.p.CenaBezDph
                 ceneCD = polozkacennika.p.CenaDph
-                PrepoctyOasis.VypocitajCenyZhora(ceneCBD, ceneCD, polozkacennika.pol.DphSadzba, eCharakterCeny.Na_euro, Uow.AplikaciaDataSelneRix.Nastavenia.GlobalOasis.ZaokruhleniePredajnychCien, False)
+                PrepoctyOasis.VypocitajCenyZhora(ceneCBD, ceneCD, polozkacennika.pol.DphSadzba, eCharakterCeny.Maloobchodná, Uow.AplikaciaDataSelneRix.Nastavenia.GlobalOasis.ZaokruhleniePredajnychCien, False)
                 polozkacennika.p.CenaDph = ceneCD
                 polozkacennika.p.CenaBezDph = ceneCBD
             End If

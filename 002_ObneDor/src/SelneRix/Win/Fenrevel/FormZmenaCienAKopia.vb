@@ -40,7 +40,7 @@ Partial Public Class FormZmenaCienAKopia
         ' any user edit.
         BImageComboBoxEditPlatnost_EditValueChanged(BImageComboBoxEditPlatnostPovodny, Nothing)
         SpolFun.BindImageComboBoxEditEnum(BImageComboBoxEditPlatnost, GetType(tCennik.ePlatnost), String.Empty, Nothing, False)
-        BImageComboBoxEditPlatnost.EditValue = tCennik.ePlatnost.Trvala
+        BImageComboBoxEditPlatnost.EditValue = tCennik.ePlatnost.Platný
 
         ' All four dates start as today, so the initial Od/Do pairs are equal and pass validation.
         BDateEditOd.DateTime = Today
@@ -143,7 +143,7 @@ Partial Public Class FormZmenaCienAKopia
     Private Function Validacia() As (Notifikacia As Boolean, Spravy As String)
         'Platnost Pôvodného cenníka
         Dim epPre As tCennik.ePlatnost = BImageComboBoxEditPlatnostPovodny.EditValue
-        If epPre = tCennik.ePlatnost.Trvala Then
+        If epPre = tCennik.ePlatnost.Platný Then
             Dim dodaPre As Date = BDateEditPovodnyPlatnostOd.DateTime
             Dim dokaPre As Date = BDateEditPlatnostPovodnyDo.DateTime
             If dodaPre > dokaPre Then
@@ -152,7 +152,7 @@ Partial Public Class FormZmenaCienAKopia
         End If
         'Platnost Nového cenníka
         Dim epNo As tCennik.ePlatnost = BImageComboBoxEditPlatnost.EditValue
-        If epNo = tCennik.ePlatnost.Trvala Then
+        If epNo = tCennik.ePlatnost.Platný Then
             Dim dodaNo As Date = BDateEditOd.EditValue
             Dim dokaNo As Date = BDateEditDo.EditValue
             If dodaNo > dokaNo Then
