@@ -27,21 +27,24 @@ Public Class BaseLinker
     End Sub
 
     ''' <summary>Sends the global stock of each card (without the price and text-field settings).</summary>
-    Public Sub SpracujAOdsliStavyKartyNaBase(lKatalogy As List(Of tKatalog))
+    Public Function SpracujAOdsliStavyKartyNaBase(lKatalogy As List(Of tKatalog)) As Threading.Tasks.Task
         PosliStavy(lKatalogy)
-    End Sub
+        Return Threading.Tasks.Task.CompletedTask
+    End Function
 
     ''' <summary>
     ''' Sends the stock when it changed, and the prices and text fields the Base settings name when the price
     ''' changed.
     ''' </summary>
-    Public Sub SpracujAOdsliStavACeny(lKatalogy As List(Of tKatalog), lZmenenyStav As Boolean, lZmenenaCena As Boolean)
+    Public Function SpracujAOdsliStavACeny(lKatalogy As List(Of tKatalog), lZmenenyStav As Boolean, lZmenenaCena As Boolean) As Threading.Tasks.Task
         If lZmenenyStav Then PosliStavy(lKatalogy)
         If lZmenenaCena Then
             PosliCeny(lKatalogy)
             PosliTextovePolia(lKatalogy)
         End If
-    End Sub
+        ' s17g002cl: a finished task, as 002's catalogue panel awaits it (the work runs on the caller's thread)
+        Return Threading.Tasks.Task.CompletedTask
+    End Function
 
     ' The stock goes to the warehouse key Base uses: its type and number, e.g. "bl_123".
     Private Sub PosliStavy(lKatalogy As List(Of tKatalog))

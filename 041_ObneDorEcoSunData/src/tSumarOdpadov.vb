@@ -30,61 +30,61 @@ Public Class tSumarOdpadov
   ''' <summary>
   ''' Captions are resolved with tKatalog as the type, so the resource keys must exist there.
   ''' </summary>
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "Obdobie"), XE.Size(GetType(String), XE.eSize.Obdobie)>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "Obdobie"), XE.Size(10)>
   Public Property Obdobie As String
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "PapierovyOdpad")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "PapierovyOdpad")>
   Public Property PapierovyOdpad As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "PapierovyOdpadZ")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "PapierovyOdpadZ")>
   Public Property PapierovyOdpadZ As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "PapierovyOdpadT")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "PapierovyOdpadT")>
   Public Property PapierovyOdpadT As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "PlastovyOdpad")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "PlastovyOdpad")>
   Public Property PlastovyOdpad As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "PlastovyOdpadZ")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "PlastovyOdpadZ")>
   Public Property PlastovyOdpadZ As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "PlastovyOdpadT")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "PlastovyOdpadT")>
   Public Property PlastovyOdpadT As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "DrevenyOdpad")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "DrevenyOdpad")>
   Public Property DrevenyOdpad As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "DrevenyOdpadZ")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "DrevenyOdpadZ")>
   Public Property DrevenyOdpadZ As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "DrevenyOdpadT")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "DrevenyOdpadT")>
   Public Property DrevenyOdpadT As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "KovovyOdpad")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "KovovyOdpad")>
   Public Property KovovyOdpad As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "KovovyOdpadZ")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "KovovyOdpadZ")>
   Public Property KovovyOdpadZ As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "KovovyOdpadT")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "KovovyOdpadT")>
   Public Property KovovyOdpadT As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "SklenenyOdpad")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "SklenenyOdpad")>
   Public Property SklenenyOdpad As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "SklenenyOdpadZ")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "SklenenyOdpadZ")>
   Public Property SklenenyOdpadZ As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "SklenenyOdpadT")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "SklenenyOdpadT")>
   Public Property SklenenyOdpadT As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "ElektroOdpad")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "ElektroOdpad")>
   Public Property ElektroOdpad As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "ElektroOdpadZ")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "ElektroOdpadZ")>
   Public Property ElektroOdpadZ As Decimal
 
-  <DisplayName(GetType(tKatalog), "EcoSunDataRes", "ElektroOdpadT")>
+  <DXDisplayName(GetType(tKatalog), "EcoSunDataRes", "ElektroOdpadT")>
   Public Property ElektroOdpadT As Decimal
 
   ''' <summary>
@@ -99,7 +99,7 @@ Public Class tSumarOdpadov
   ''' <summary>
   ''' Nothing here keeps typ in step with TypEnum; whoever fills the object sets both.
   ''' </summary>
-  <XE.Size(GetType(String), XE.eSize.SkladTyp)>
+  <XE.Size(XE.SizeAttribute.DefaultStringMappingFieldSize)>
   Public Property typ As String
 
   Public Property TypEnum As etypOdpad

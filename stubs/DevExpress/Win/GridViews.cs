@@ -661,7 +661,7 @@ namespace DevExpress.XtraGrid.Views.Base
             FocusedRowHandle = h;
             InitNewRow?.Invoke(this, new InitNewRowEventArgs(h));
         }
-        public virtual bool UpdateCurrentRow()
+        public override bool UpdateCurrentRow()
         {
             if (ValidateRow != null && IsValidRowHandle(focusedRowHandle))
             {

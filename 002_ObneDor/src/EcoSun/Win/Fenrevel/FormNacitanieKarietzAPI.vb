@@ -182,10 +182,10 @@ Public Class FormNacitanieKarietzAPI
         ' for PD, one other than 23 that is valid in the current year; for RS, one other than 19
         ' at level 1.
         If katalog.Uow.AplikaciaDataEcoSun.SpolocneAppData.Sollabex Then
-            If dsa.TypDph = eDphTyp.PD Then
-                dsa = (From x In New XPQuery(Of tDphSadzba)(uow) Where x.Percento <> 23 And x.TypDph = eDphTyp.PD And x.PlatnostOd.Year <= CInt(uow.AplikaciaDataEcoSun.Rok()) And CInt(uow.AplikaciaDataEcoSun.Rok()) <= x.PlatnostDo.Year).FirstOrDefault
-            ElseIf dsa.TypDph = eDphTyp.RS Then
-                dsa = (From x In New XPQuery(Of tDphSadzba)(uow) Where x.Percento <> 19 And x.TypDph = eDphTyp.RS And x.Uroven = 1).FirstOrDefault
+            If dsa.TypDph = eDphTyp.Základná Then
+                dsa = (From x In New XPQuery(Of tDphSadzba)(uow) Where x.Percento <> 23 And x.TypDph = eDphTyp.Základná And x.PlatnostOd.Year <= CInt(uow.AplikaciaDataEcoSun.Rok()) And CInt(uow.AplikaciaDataEcoSun.Rok()) <= x.PlatnostDo.Year).FirstOrDefault
+            ElseIf dsa.TypDph = eDphTyp.Znížená Then
+                dsa = (From x In New XPQuery(Of tDphSadzba)(uow) Where x.Percento <> 19 And x.TypDph = eDphTyp.Znížená And x.Uroven = 1).FirstOrDefault
             End If
             katalog.DphSadzba = dsa
         End If

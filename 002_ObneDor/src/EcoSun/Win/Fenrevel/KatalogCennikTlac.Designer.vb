@@ -27,7 +27,7 @@ Partial Class KatalogCennikTlac
         Me.PopupContainerControlCena = New DevExpress.XtraEditors.PopupContainerControl()
         Me.VyberTypuCenyCena = New ObneDor.EcoSun.Win.Fenrevel.VyberTypuCeny()
         Me.PopupContainerEditCena = New DevExpress.XtraEditors.PopupContainerEdit()
-        Me.UPanelGridCennik = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridCennikTlac()
+        Me.UPanelGridCennik = New ObneDor.SelneRix.Win.Fenrevel.uPanelGridCennikTlac()
         Me.BSimpleButtonZrusit = New ObneDor.Fw.Win.bSimpleButton()
         Me.BSimpleButtonTlac = New ObneDor.Fw.Win.bSimpleButton()
         Me.BLayoutControlGroupRoot = New ObneDor.Fw.Win.bLayoutControlGroup()
@@ -129,7 +129,7 @@ Partial Class KatalogCennikTlac
         Me.UPanelGridCennik.filteringUIContext = Nothing
         Me.UPanelGridCennik.FormatColumnsDict = Nothing
         Me.UPanelGridCennik.GridID = Nothing
-        Me.UPanelGridCennik.GridStatusBar = CType(0, ObneDor.Fw.Data.Enums.eUPanelGridStatusBar)
+        Me.UPanelGridCennik.GridStatusBar = CType(0, ObneDor.Fw.Win.Moznosti)
         Me.UPanelGridCennik.IsLinqDatasource = False
         Me.UPanelGridCennik.jePrezeraciMod = False
         Me.UPanelGridCennik.LinqIFSource = Nothing

@@ -96,7 +96,7 @@ Public Class TlacakKatalog
                                     layRadioGroupZaznamOPrijmeAVydaji}
         lLayoutControlItems.SetVisibility(False, False)
         If JeTlacPrecenovaciProtokol Then
-            ZapniViditelnostMoznostiVyberuZGriduVlastne()
+            ZapniViditelnostMoznostiVyberuZGridu()
             ZapniViditelnostDatumyOdDo()
             ZapniViditelnostVyberuCenovejHladiny()
 
@@ -245,7 +245,7 @@ Public Class TlacakKatalog
             End If
             ' The selling level covers every price type from 1 to 8. Any other level matches its
             ' own single type.
-            If lCenHladina = tCennik.eHladina.Predajna Then
+            If lCenHladina = tCennik.eHladina.Vsetky Then
                 data = data.
                         Where(Function(h) (h.TypCeny >= 1 AndAlso h.TypCeny <= 8))
             Else

@@ -46,9 +46,9 @@ Public Class TlacakKatalogCennik
             Case 303
                 ' This built-in layout name must match the one in ChcemPridatVlastne, or a user's
                 ' variant would attach to a different report.
-                Me.PripravReport(vNazovRepXtraVstavany:="RPT_FENREVEL_KatalogCennik",
-                                 vNazovRepXtraVlastny:=oTlacakTree.NodeNazov,
-                                 pReportParObj:=lReportParObjEcoSunFenrevel)
+                Me.PripravReport(lreportName:="RPT_FENREVEL_KatalogCennik",
+                                 lreportTitle:=oTlacakTree.NodeNazov,
+                                 lReportParObj:=lReportParObjEcoSunFenrevel)
 
             Case Else
                 Exit Function
@@ -66,7 +66,7 @@ Public Class TlacakKatalogCennik
         ' notice.
         Select Case oTlacakTree.ParentIndex
             Case 303
-                Me.PridajVlastne(Me.oTlacakTree, vNazovRepXtraVstavany:="RPT_FENREVEL_KatalogCennik")
+                Me.PridajVlastne(Me.oTlacakTree, akyreport:="RPT_FENREVEL_KatalogCennik")
 
             Case Else
                 Exit Sub

@@ -47,7 +47,7 @@ Namespace EcoSun.Win.Fenrevel
 
             ' Distinct does not promise to keep the query's order, so the list is sorted again in
             ' memory below.
-            Dim lLookup = (From k In New XPQuery(Of tKarta)(uow) Where k.Typ = Karta.KatalogovaKartaZasoby And k.Katalog.HlavnyDodavatel IsNot Nothing Order By k.Katalog.HlavnyDodavatel.Organizacia.Nazov Select k.Katalog.HlavnyDodavatel.Organizacia).Distinct.ToList
+            Dim lLookup = (From k In New XPQuery(Of tKarta)(uow) Where k.Typ = eTypKarty.Komis And k.Katalog.HlavnyDodavatel IsNot Nothing Order By k.Katalog.HlavnyDodavatel.Organizacia.Nazov Select k.Katalog.HlavnyDodavatel.Organizacia).Distinct.ToList
             ' The organization can be Nothing even when a main supplier exists; such entries sort
             ' as empty and are skipped.
             For Each lPolozka1 In lLookup.OrderBy(Function(x) If(x?.Nazov, String.Empty))

@@ -589,7 +589,7 @@ Public Class uPanelGridCennikPolozky
 
         If Ceny Then
             AplikaciaWin.MainForm.SpustEditOknoEditObj(editObjektPom, GetType(EditKatalogKarta), oAplikaciaWin, Nothing,
-                                                    EditMod.Change, Nothing, Nothing, "", New FormParam(11, "PREDAJNECENY"), Nothing, Nothing, True)
+                                                    EditMod.Change, Nothing, Nothing, "", New FormParam(eAplikaciaTyp.Oasis, "PREDAJNECENY"), Nothing, Nothing, True)
         Else
             AplikaciaWin.MainForm.SpustEditOknoEditObj(editObjektPom, GetType(EditKatalogKarta), oAplikaciaWin, Nothing,
                                                     EditMod.Change, Nothing, Nothing, "", Nothing, Nothing, Nothing, True)

@@ -299,7 +299,7 @@ Partial Public Class uPanelGridKatalog
         Dim fp As New GridFormParametre
         ' This lists tSklPrij records whose Katalog is the focused card. The card itself is passed
         ' along as PomocnyObjekt.
-        fp.Criteria = CriteriaOperator.Parse($"{NameOf(tSklPrij.Katalog)} = ?", PomObj.Oid)
+        fp.Criteria = CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)} = ?", PomObj.Oid)
         fp.PomocnyObjekt = PomObj
         fp.TypZobrazenia = 10
 

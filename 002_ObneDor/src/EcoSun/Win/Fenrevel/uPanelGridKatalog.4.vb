@@ -304,7 +304,7 @@ Namespace EcoSun.Win.Fenrevel
                         ' If the result is Nothing, the null-conditional yields Nothing and the
                         ' block is skipped.
                         If pridavane?.Count > 0 Then
-                            lzoznam.Cast(Of tKatalog).ForEach(AddressOf PridatParametre)
+                            lzoznam.Cast(Of tKatalog).ForEach(Sub(kat) PridatParametre(kat, pridavane))
 
                             formVyber.uow.CommitChanges()
 

@@ -378,11 +378,11 @@ Public Class uPanelGridVyrobnyPrikaz
             Select Case e.KeyCode
                 Case Keys.D
                     If ADE.SpolocneAppDataEcoSun.Rallevik Then
-                        VytlacDokladVP(eTlacCezKlaves.Tlacit, 306, Me, EditDoklad)
+                        VytlacDokladVP(eTlacCezKlaves.Klaves, 306, Me, EditDoklad)
                     End If
                 Case Keys.F
                     If ADE.SpolocneAppDataEcoSun.Rallevik Then
-                        VytlacDokladVP(eTlacCezKlaves.Tlacit, 307, Me, EditDoklad)
+                        VytlacDokladVP(eTlacCezKlaves.Klaves, 307, Me, EditDoklad)
                     End If
 
             End Select
@@ -499,7 +499,7 @@ Public Class uPanelGridVyrobnyPrikaz
         pCriteria = Nothing
         Dim Result As New List(Of T)
         If formvyber.TypVyberu = Fw.Data.eTypVyberu.Oznacene Then
-            pCriteria = CriteriaOperator.Parse(eTR._OznacX.Meno & "=?", eTR.oznaceneX)
+            pCriteria = CriteriaOperator.Parse("OznacX=?", "X")
             collecionVybranych = New XPCollectionSun(Of T)(pUow, pCriteria)
 
             If collecionVybranych.Count > 0 Then

@@ -53,7 +53,7 @@ Partial Public Class uPanelGridCennikTlac
 #Region "public & private sub"
         Public Overrides Sub NaplnZoznam()
             Dim lAkeZaznamy As New AkoZapnutGridove(eAkeZaznamyGridu.eVsetkyAleboJedenNevyhnutny, True, False)
-            MyBase.pridajRiadok("Cenník", "", 303, 1, GetType(TlacakBaseEmpty), GetType(TlacakKatalogCennik), lAkeZaznamy, GetType(uPanelGridCennikTlac), False, 2, GetType(TlacakKatalogCennikParametre), eTypStav.Aktivny, "")
+            MyBase.pridajRiadok("Cenník", "", 303, 1, GetType(TlacakBaseEmpty), GetType(TlacakKatalogCennik), lAkeZaznamy, GetType(uPanelGridCennikTlac), False, 2, GetType(TlacakKatalogCennikParametre), eTypStav.Standardny, "")
 
         End Sub
 #End Region
