@@ -5,7 +5,7 @@ Public Module ExtensionsValidacia
     ''' Returns (broken, type, message). True means the rule failed. Throws when the object has no
     ''' validator.
     ''' </summary>
-    Public Function ValidujPravidlo(businessObjekt As XPObjectObneDor, propertyName As String) As (Boolean, ErrorType, String)
+    <System.Runtime.CompilerServices.Extension> Public Function ValidujPravidlo(businessObjekt As XPObjectObneDor, propertyName As String) As (Boolean, ErrorType, String)
 
         Dim validator = businessObjekt.Validator
 

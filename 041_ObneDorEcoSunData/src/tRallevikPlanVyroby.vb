@@ -28,6 +28,10 @@ Public Class tRallevikPlanVyroby
         <Description("Výrobok")> Vyrobok
         <Description("Polotovar")> Polotovar
         <Description("Surovina")> Surovina
+        ' s17g002cl: the other version's supply rows of the breakdown (002 GridRallevikPlanVyrobyRozpad colours them: purchase, issued order, production)
+        <Browsable(False)> Nakup_KD_PC = 4
+        <Browsable(False)> Objednavka_OV = 5
+        <Browsable(False)> Vyroba_VO = 6
     End Enum
 #End Region
 #Region "Property"

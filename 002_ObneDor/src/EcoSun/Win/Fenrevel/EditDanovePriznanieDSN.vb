@@ -270,7 +270,7 @@ Public Class EditDanovePriznanieDSN
         Try
             Me.CheckPostaveniePlatitel.Checked = Vykaz.PostavenieOsoby = EcoSun.Data.eDnsPostavenieOsoby.Platitel
             Me.CheckPostavenieExporter.Checked = Vykaz.PostavenieOsoby = EcoSun.Data.eDnsPostavenieOsoby.Exporter
-            Me.CheckPostaveniePar11.Checked = Vykaz.PostavenieOsoby = EcoSun.Data.eDnsPostavenieOsoby.Par11
+            Me.CheckPostaveniePar11.Checked = Vykaz.PostavenieOsoby = EcoSun.Data.eDnsPostavenieOsoby.OsobaPodlaPar11
 
             Me.CheckDruhRiadne.Checked = Vykaz.DruhPriznania = EcoSun.Data.eDnsDruhPriznania.Riadne
             Me.CheckDruhOpravne.Checked = Vykaz.DruhPriznania = EcoSun.Data.eDnsDruhPriznania.Opravne
@@ -325,9 +325,9 @@ Public Class EditDanovePriznanieDSN
         ElseIf Me.CheckPostavenieExporter.Checked Then
             Vykaz.PostavenieOsoby = EcoSun.Data.eDnsPostavenieOsoby.Exporter
         ElseIf Me.CheckPostaveniePar11.Checked Then
-            Vykaz.PostavenieOsoby = EcoSun.Data.eDnsPostavenieOsoby.Par11
+            Vykaz.PostavenieOsoby = EcoSun.Data.eDnsPostavenieOsoby.OsobaPodlaPar11
         Else
-            Vykaz.PostavenieOsoby = EcoSun.Data.eDnsPostavenieOsoby.Nevybrane
+            Vykaz.PostavenieOsoby = EcoSun.Data.eDnsPostavenieOsoby.Neurcene
         End If
 
         If Me.CheckDruhRiadne.Checked Then
@@ -337,7 +337,7 @@ Public Class EditDanovePriznanieDSN
         ElseIf Me.CheckDruhDodatocne.Checked Then
             Vykaz.DruhPriznania = EcoSun.Data.eDnsDruhPriznania.Dodatocne
         Else
-            Vykaz.DruhPriznania = EcoSun.Data.eDnsDruhPriznania.Nevybrane
+            Vykaz.DruhPriznania = EcoSun.Data.eDnsDruhPriznania.Neurcene
         End If
     End Sub
 

@@ -94,7 +94,7 @@ Public Class EditUkolovyListokSkenovanieRallevik
         BindXpoGridLookup(BGridLookUpEditPracovnik, NameOf(tOsoba.Priezvisko), xpPracovnici, $"{NameOf(EditObjekt.Pracovnik)}!", {NameOf(tOsoba.OSC), NameOf(tOsoba.Priezvisko), NameOf(tOsoba.Meno)}, 0)
         BindXpoGridLookup(BGridLookUpEditVyrobnyPrikaz, NameOf(tVyrobnyPrikaz.Cislo), xpVyrobnePrikazy, $"{NameOf(EditObjekt.VyrobnyPrikaz)}!", {NameOf(tVyrobnyPrikaz.Cislo), NameOf(tVyrobnyPrikaz.Popis), $"{NameOf(tVyrobnyPrikaz.Sklad)}.{NameOf(tSklad.Cislo)}", NameOf(tVyrobnyPrikaz.Datum)}, 0)
         BindXpoGridLookup(BGridLookUpEditVyrobok, NameOf(tKatalog.CisloNazov), xpVyrobky, $"{NameOf(EditObjekt.Vyrobok)}!", {NameOf(tKatalog.Cislo), NameOf(tKatalog.Nazov)}, 0)
-        BindXpoGridLookup(BGridLookUpEditVykonovaNorma, $"{NameOf(EditObjekt.PoradoveCislo)}", xpVykonoveNormy, $"{NameOf(EditObjekt.OperaciaVN)}!", {$"{NameOf(tVykonovaNorma.PoradoveCislo)}", $"{NameOf(tVykonovaNorma.Operacia)}.{NameOf(tVyrobnaOperacia.Kod)}", $"{NameOf(tVykonovaNorma.Operacia)}.{NameOf(tVyrobnaOperacia.Nazov)}"}, 0)
+        BindXpoGridLookup(BGridLookUpEditVykonovaNorma, $"{NameOf(EditObjekt.PoradoveCislo)}", xpVykonoveNormy, $"{NameOf(EditObjekt.OperaciaVN)}!", {$"{NameOf(tVykonovaNorma.iPoradieRiadku)}", $"{NameOf(tVykonovaNorma.Operacia)}.{NameOf(tVyrobnaOperacia.Kod)}", $"{NameOf(tVykonovaNorma.Operacia)}.{NameOf(tVyrobnaOperacia.Nazov)}"}, 0)
         BindXpoGridLookup(BGridLookUpEditOperacia, $"{NameOf(tVyrobnaOperacia.KodNazov)}", xpVyrobneOperacie, $"{NameOf(EditObjekt.VyrobnaOperacia)}!", {$"{NameOf(tVyrobnaOperacia.Kod)}", $"{NameOf(tVyrobnaOperacia.Nazov)}"}, 0)
         BindXpoTextEdit(BTextEditSerioveCislo, NameOf(EditObjekt.SerioveCislo))
         BindXpoTextEdit(BTextEditCisloBoxu, NameOf(EditObjekt.CisloBoxu))
@@ -132,7 +132,7 @@ Public Class EditUkolovyListokSkenovanieRallevik
         InicializaciaData()
 
         If EditMod = EditMod.Novy Then
-            EditObjekt.Typ = eTypUkolovehoListka.RALLEVIK
+            EditObjekt.Typ = eTypUkolovehoListka.SkenovanyPopriVyrabaniVRealnomCase
             ' Midnight of the default date marks "not yet set"; the save handler replaces it with
             ' Now.
             BDateEditDatum.EditValue = CDate("00:00:00")
@@ -267,7 +267,7 @@ Public Class EditUkolovyListokSkenovanieRallevik
 
                 ' Prefers the norm that matches both operation code and sequence number.
                 Dim vykonovaNorma As tVykonovaNorma = (From vn As Object In vyrobok.VykonovaNorma
-                           Where DirectCast(vn, tVykonovaNorma).Operacia.Kod = kodOperacie AndAlso DirectCast(vn, tVykonovaNorma).PoradoveCislo = CDec(porCislo)
+                           Where DirectCast(vn, tVykonovaNorma).Operacia.Kod = kodOperacie AndAlso DirectCast(vn, tVykonovaNorma).iPoradieRiadku = CDec(porCislo)
                            Select DirectCast(vn, tVykonovaNorma)).FirstOrDefault
                 ' Falls back to the first norm of the same operation when the scanned sequence
                 ' number matches none.

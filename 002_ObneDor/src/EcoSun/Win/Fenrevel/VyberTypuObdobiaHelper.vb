@@ -24,17 +24,17 @@ Public Class VyberTypuObdobiaHelper
 		' key 3 gives period "3", not the label "03".
 		Dim kluc As Integer = CInt(lToolbarComboItem.Kluc)
 		If kluc < 13 Then
-			_vybranyTypObdobia = uPanelVyberObdobia.eSposobVyberuObdobia.JedenMesiac
+			_vybranyTypObdobia = uPanelVyberObdobia.eSposobVyberuObdobia.Vybrane
 			_vybraneObdobie = CStr(lToolbarComboItem.Kluc)
 		ElseIf kluc = 14 Then
-			_vybranyTypObdobia = uPanelVyberObdobia.eSposobVyberuObdobia.Aktualneobdobie
+			_vybranyTypObdobia = uPanelVyberObdobia.eSposobVyberuObdobia.Aktualne
 			_vybraneObdobie = CType(panel.oAplikaciaData, AplikaciaBase).ROT.ObdobieStr
 		ElseIf kluc = 15 Then
 			' The interval choice keeps the period string from the previous selection.
-			_vybranyTypObdobia = uPanelVyberObdobia.eSposobVyberuObdobia.Obdobie
+			_vybranyTypObdobia = uPanelVyberObdobia.eSposobVyberuObdobia.Interval
 		Else
 			' Key 13 and any unknown key both mean all periods.
-			_vybranyTypObdobia = uPanelVyberObdobia.eSposobVyberuObdobia.VsetkyObdobia
+			_vybranyTypObdobia = uPanelVyberObdobia.eSposobVyberuObdobia.Vsetky
 		End If
 
 		RaiseEvent SelectionChanged(_vybranyTypObdobia, _vybraneObdobie)

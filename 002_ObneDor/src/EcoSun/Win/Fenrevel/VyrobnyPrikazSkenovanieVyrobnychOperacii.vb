@@ -199,7 +199,7 @@ Public Class VyrobnyPrikazSkenovanieVyrobnychOperacii
         ' Returns the latest completed operation by sequence number, or Nothing when none is
         ' completed.
         Return (From ul As tUkolovyListok In pVyrobnyPrikaz.UkoloveListky.OfType(Of tUkolovyListok)() Order By ul.PoradoveCislo Descending
-                Select ul Where ul.Typ = eTypUkolovehoListka.Operacia AndAlso ul.JeUkoncenaOperacia).FirstOrDefault()
+                Select ul Where ul.Typ = eTypUkolovehoListka.SkenovanyPopriVyrabaniVRealnomCase AndAlso ul.JeUkoncenaOperacia).FirstOrDefault()
     End Function
 
     ''' <summary>
@@ -262,7 +262,7 @@ Public Class VyrobnyPrikazSkenovanieVyrobnychOperacii
         Dim iOperacia As tUkolovyListok = Nothing
         If iPoradoveCislo > 0 Then
             iOperacia = (From ul As tUkolovyListok In iVyrobnyPrikaz.UkoloveListky.OfType(Of tUkolovyListok)()
-                         Where ul.PoradoveCislo = iPoradoveCislo AndAlso ul.Typ = eTypUkolovehoListka.Operacia).FirstOrDefault()
+                         Where ul.PoradoveCislo = iPoradoveCislo AndAlso ul.Typ = eTypUkolovehoListka.SkenovanyPopriVyrabaniVRealnomCase).FirstOrDefault()
             ' Operations without OperaciaVN.Operacia are ignored because TextyAktualizuj reads its
             ' Nazov.
             If iOperacia Is Nothing OrElse iOperacia.OperaciaVN Is Nothing OrElse iOperacia.OperaciaVN.Operacia Is Nothing Then Exit Sub

@@ -40,7 +40,7 @@ Public Class uPanelGridKomisPredaj
 
         _vyberTypuObdobiaHelper = New VyberTypuObdobiaHelper(Me, BarEditItemObdobie)
         ' Starts unlimited, which matches the Neobmedzene branch of NastavDatovyZdroj.
-        _vybranyTypObdobia = uPanelVyberObdobia.eSposobVyberuObdobia.Neobmedzene
+        _vybranyTypObdobia = uPanelVyberObdobia.eSposobVyberuObdobia.Vsetky
 
         _zahrnutInternePohybyHelper = New ZahrnutInternePohybyHelper(Me, BarEditItemInternePohyby)
 
@@ -100,7 +100,7 @@ Public Class uPanelGridKomisPredaj
 
         ' The success prompt also needs rows in the grid, so an empty grid reports failure even
         ' when every export returned True.
-        If GridControl_MainView.DataRowCount > 0 AndAlso result Then
+        If GridView.DataRowCount > 0 AndAlso result Then
             If Info.Yn("Export prebehol úspešne. Prajete si otvoriť umiestnenie exportu?") Then
                 Process.Start(oAplikaciaData.NastaveniaFw.Uzivatel.DajCestuPreZostavy)
             End If
@@ -115,7 +115,7 @@ Public Class uPanelGridKomisPredaj
         _vybranyTypObdobia = lVybranyTypObdobia
         _vybraneObdobie = lVybraneObdobie
         ' The Od/Do date bar is shown only for the date-range period type.
-        BarDateIntervalFilter.Visible = (lVybranyTypObdobia = uPanelVyberObdobia.eSposobVyberuObdobia.Od_Do)
+        BarDateIntervalFilter.Visible = (lVybranyTypObdobia = uPanelVyberObdobia.eSposobVyberuObdobia.Interval)
         NastavDatovyZdroj()
     End Sub
 
@@ -144,16 +144,16 @@ Public Class uPanelGridKomisPredaj
             Dim lKomisPrehrehl As New tKartaKomisPrehladHeader(Uow)
 
             Select Case _vybranyTypObdobia
-                Case uPanelVyberObdobia.eSposobVyberuObdobia.Obdobni
+                Case uPanelVyberObdobia.eSposobVyberuObdobia.Aktualne
                     lKomisPrehrehl.NastavRiadkyPrehladu(GetCheckedDodavatelia, _zahrnutInternePohyby, _vybranySklad, CInt(Uow.AplikaciaData.ROT.ObdobieStr))
-                Case uPanelVyberObdobia.eSposobVyberuObdobia.Konkretne_Obdobie
+                Case uPanelVyberObdobia.eSposobVyberuObdobia.Vybrane
                     ' _vybraneObdobie must hold an integer period string, or CInt throws.
                     lKomisPrehrehl.NastavRiadkyPrehladu(GetCheckedDodavatelia, _zahrnutInternePohyby, _vybranySklad, CInt(_vybraneObdobie))
-                Case uPanelVyberObdobia.eSposobVyberuObdobia.Od_Do
+                Case uPanelVyberObdobia.eSposobVyberuObdobia.Interval
                     ' These dates come from the date bar, which is shown only for Od_Do. Load
                     ' gives both a default value.
                     lKomisPrehrehl.NastavRiadkyPrehladu(GetCheckedDodavatelia, _zahrnutInternePohyby, _vybranySklad, CDate(BarEditItemDatumOd.EditValue), CDate(BarEditItemDatumDo.EditValue))
-                Case uPanelVyberObdobia.eSposobVyberuObdobia.Neobmedzene
+                Case uPanelVyberObdobia.eSposobVyberuObdobia.Vsetky
                     lKomisPrehrehl.NastavRiadkyPrehladu(GetCheckedDodavatelia, _zahrnutInternePohyby, _vybranySklad)
             End Select
 

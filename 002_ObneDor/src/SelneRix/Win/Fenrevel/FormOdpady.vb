@@ -125,7 +125,7 @@ Public Class FormOdpady
                                 ' the ObdobieMesiac filter.
                                 lMesiac = lZoz.Key.ToString.Substring(0, 2)
                                 lsumarOdpadov = lZoz.Value
-                                If lsumarOdpadov.TypEnum = tSumarOdpadov.etypOdpad.pocetZeVd Then
+                                If lsumarOdpadov.TypEnum = tSumarOdpadov.etypOdpad.VE Then
 
 
                                     ' The catalogue member name is built from a prefix and the
@@ -137,7 +137,7 @@ Public Class FormOdpady
                                     ' starts with "215" or "216", that have DL set and belong to
                                     ' the same month.
                                     lPPMnozstvo = (From hk In Uow.Query(Of tPolFS)()
-                                           Where hk.DokladFS.Tpoh = tDokladFenrevelShop.etypFenrevelSkladovyPohyb.vydajVnutornyVydaj _
+                                           Where hk.DokladFS.Tpoh = eTpoh.VE _
                                                  And hk.Katalog.Oid = lKatalog.Oid _
                                                  And (hk.DokladFS.Typ.Kod.Substring(0, 3) = "215" Or hk.DokladFS.Typ.Kod.Substring(0, 3) = "216") _
                                                  And hk.DokladFS.DL _
@@ -151,7 +151,7 @@ Public Class FormOdpady
                                         ' code prefix "115" under the same DL and month
                                         ' conditions.
                                         lPPMnozstvo = (From hk In Uow.Query(Of tPolFS)()
-                                                         Where hk.DokladFS.Tpoh = tDokladFenrevelShop.etypFenrevelSkladovyPohyb.prijemVnutornyPrijem _
+                                                         Where hk.DokladFS.Tpoh = eTpoh.PE _
                                                                And hk.Katalog.Oid = lKatalog.Oid _
                                                                And hk.DokladFS.Typ.Kod.Substring(0, 3) = "115" _
                                                                And hk.DokladFS.DL _
@@ -230,7 +230,7 @@ Public Class FormOdpady
 
 
         ' Defaults to pocetZeVd when no value is set after binding.
-        If BImageComboBoxEditTyp.EditValue Is Nothing Then BImageComboBoxEditTyp.EditValue = tSumarOdpadov.etypOdpad.pocetZeVd
+        If BImageComboBoxEditTyp.EditValue Is Nothing Then BImageComboBoxEditTyp.EditValue = tSumarOdpadov.etypOdpad.VE
 
 
 
