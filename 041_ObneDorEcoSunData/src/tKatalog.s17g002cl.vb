@@ -18,7 +18,12 @@ Partial Public Class tKatalog
     Public Function DajAleboPridajParameter(lParameter As tParameterPolozka) As tKatalogParameter
         Dim lRiadok = Parametre.FirstOrDefault(Function(x) x.Parameter IsNot Nothing AndAlso x.Parameter.Oid = lParameter.Oid)
         If lRiadok Is Nothing Then
-            lRiadok = New tKatalogParameter(Uow) With {.Parameter = lParameter, .Poradie = Parametre.Count + 1}
+            ' as uPanelGridParameterPolozka adds a card's parameter line
+            lRiadok = New tKatalogParameter(Uow)
+            CType(lRiadok, XPObjectBase).Oid = Guid.NewGuid
+            lRiadok.Parameter = lParameter
+            lRiadok.Poradie = Parametre.Count + 1
+            lRiadok.Katalog = Me
             Parametre.Add(lRiadok)
         End If
         Return lRiadok
