@@ -117,6 +117,20 @@ Public Enum eGroupNastavenieTlace
     PodlaGridu
     Vlastne
     Nastavenia
+    ' s17g002pd: 002's print parameter panels name their own kind (as 002's TlacakPFVparametre etc.: Vlastne); where a
+    ' print starts: from the document panel = PodlaGridu, the rest is none of the three cases 014 tells apart
+    <System.ComponentModel.Browsable(False)> ParametreOD = Vlastne
+    <System.ComponentModel.Browsable(False)> OdberatelskeObjednavkyParamTlaPrt = Vlastne
+    <System.ComponentModel.Browsable(False)> RozsahDatumData = Vlastne
+    <System.ComponentModel.Browsable(False)> Fenrevel = Vlastne
+    <System.ComponentModel.Browsable(False)> eDokladyVEVY = Vlastne
+    <System.ComponentModel.Browsable(False)> Doklady = Vlastne
+    <System.ComponentModel.Browsable(False)> Panel = PodlaGridu
+    <System.ComponentModel.Browsable(False)> NoColumn = Nedefinovane
+    <System.ComponentModel.Browsable(False)> NaFormulari = Nedefinovane
+    <System.ComponentModel.Browsable(False)> _15_Vstupne = Nedefinovane
+    <System.ComponentModel.Browsable(False)> NeplatiSa = Nedefinovane
+    <System.ComponentModel.Browsable(False)> denne = Nedefinovane
     ' g003f: 003's print forms' names of where printing was started (another version's framework); none of them is one of
     ' the three cases 014 tells apart, so they are Nedefinovane here
     <System.ComponentModel.Browsable(False)> [Default] = Nedefinovane

@@ -56,6 +56,33 @@ Public Enum eTypStav
     Nic
     MaVlastne
     jeVlastny
+    ' s17g002pd: 002's print forms test the row in ChcemPridatVlastne (a row that takes own layouts, as 014's MaVlastne)
+    <System.ComponentModel.Browsable(False)> Active = MaVlastne
+    <System.ComponentModel.Browsable(False)> Aktualny = MaVlastne
+    <System.ComponentModel.Browsable(False)> SpravaUzivatela = MaVlastne
+    <System.ComponentModel.Browsable(False)> PRIVATE_REPORTY_UZIVATEL = MaVlastne
+    <System.ComponentModel.Browsable(False)> udaje = MaVlastne
+    <System.ComponentModel.Browsable(False)> ePredlaha = MaVlastne
+    <System.ComponentModel.Browsable(False)> Chcem_Pridat_Vlastne = MaVlastne
+    <System.ComponentModel.Browsable(False)> Parameter = MaVlastne
+    <System.ComponentModel.Browsable(False)> Electronic = MaVlastne
+    <System.ComponentModel.Browsable(False)> sdVlastneZostavy = MaVlastne
+    <System.ComponentModel.Browsable(False)> SpravaTypovTlace = MaVlastne
+    <System.ComponentModel.Browsable(False)> Objekt = MaVlastne
+    <System.ComponentModel.Browsable(False)> FormaReport = MaVlastne
+    <System.ComponentModel.Browsable(False)> VlastnyTyp = MaVlastne
+    <System.ComponentModel.Browsable(False)> ZA_POVINNI = MaVlastne
+    <System.ComponentModel.Browsable(False)> Priradeny = MaVlastne
+    <System.ComponentModel.Browsable(False)> SpustenaFunkcia = MaVlastne
+    <System.ComponentModel.Browsable(False)> Report = MaVlastne
+    <System.ComponentModel.Browsable(False)> Doklad = MaVlastne
+    ' s17g002pd: the same forms' names of a row that takes none (tested with <>: a plain row, Nic)
+    <System.ComponentModel.Browsable(False)> Rozna = Nic
+    <System.ComponentModel.Browsable(False)> unchecked = Nic
+    <System.ComponentModel.Browsable(False)> Group = Nic
+    <System.ComponentModel.Browsable(False)> VsetkyReporty = Nic
+    <System.ComponentModel.Browsable(False)> Okopirujem = Nic
+    <System.ComponentModel.Browsable(False)> PActParent = Nic
     ' m012: another version's names of a plain row (012 TlacakObjektPu: reports and group rows alike, as Nic here)
     Normalny = Nic
     Ziadny = Nic
@@ -91,6 +118,14 @@ Public Enum eTypTlace
     TlacitPriamo = 5
     ExportTo = 6
     DesignerRibon = 7
+    ' s17g002pd: 002's print forms' names of the print kind: screen preview = Report, the print itself = TlacitPriamo
+    <System.ComponentModel.Browsable(False)> eTlacObrazovky = Report
+    <System.ComponentModel.Browsable(False)> Preview = Report
+    <System.ComponentModel.Browsable(False)> NahladPDF = Report
+    <System.ComponentModel.Browsable(False)> Tlac = TlacitPriamo
+    <System.ComponentModel.Browsable(False)> AutomatickaTlac = TlacitPriamo
+    <System.ComponentModel.Browsable(False)> Ano = TlacitPriamo
+    <System.ComponentModel.Browsable(False)> SoSpecTlac = 102 ' s17g002pd: 002 TlacakRozvozObjednavok passes it to PripravMainKolekciu only (no branch reads it)
     <System.ComponentModel.Browsable(False)> VynutenyNajnix = 100 ' 003 MostikWinPamDll: another version's forced print mode (value unknown; no branch here names it)
     <System.ComponentModel.Browsable(False)> RTF = 101 ' 003 TlacakPracZmluvy: another version's member, no counterpart here (s15 g003g)
 End Enum
@@ -101,6 +136,9 @@ Public Enum eTypTlaceniaTlacak
     Snap
     FDF
     ExcelObjektov
+    ' s17g002pd: 002's print forms' names of the plain print kind (set in the constructor; see g003f below)
+    <System.ComponentModel.Browsable(False)> normalny = Report
+    <System.ComponentModel.Browsable(False)> Globalny = Report
     ' g003f: 003's print forms' names of their print kind (another version's framework). TlacakBase.SchovajTlacitko sets
     ' TypTlacenia again from the tree item's image before it is read, so what a form sets in its constructor is the
     ' default (Report) here

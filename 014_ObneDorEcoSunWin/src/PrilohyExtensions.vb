@@ -60,6 +60,7 @@ Public Module PrilohyExtensions
         Return druhy
     End Function
 
+    <System.Runtime.CompilerServices.Extension> ' s17g002pd: 002 rptFVDL calls it on the attachments
     Public Sub VytvorPdfDokument(vsetkyPrilohy As IEnumerable(Of tPrilohaNpBase), pdfSubor As String,
                                  NulovyIndexPred As Boolean)
         ' Attachments whose Cislo is not an integer sort last, or first when NulovyIndexPred is

@@ -469,6 +469,10 @@ Public Enum eCharakterCeny
     <System.ComponentModel.Browsable(False)> NakupnaCena = 45
     ' s16g002s: the issue-price character 002 GridEtikety recomputes a document price with
     <System.ComponentModel.Browsable(False)> Vydajova = 46
+    ' s17g002pd: the other version's price kinds 002's print parameter panels (TlacakPEDLparametre, TlacakPrecProtokol, TlacakVIparametre) test
+    <System.ComponentModel.Browsable(False)> PercentoNajODoplnku = 47
+    <System.ComponentModel.Browsable(False)> PodklProduktuNemaNastCenyAj = 48
+    <System.ComponentModel.Browsable(False)> ZakonCeny = 49
 End Enum
 
 #End Region
@@ -586,6 +590,8 @@ Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu
     <System.ComponentModel.Browsable(False)> PS = 114
     <System.ComponentModel.Browsable(False)> Su = 115
     <System.ComponentModel.Browsable(False)> SS = 116
+    ' s17g002pd: the other version's line of a component combination (002 TlacakObjednavkaKominov leaves it out of its sums)
+    <System.ComponentModel.Browsable(False)> KombinaciaKomponentov = 117
 End Enum
 
 ''' <summary>

@@ -224,6 +224,8 @@ Public Enum eFormaUhrady
     <Browsable(False)> <Description("Složenka")> eSlozenka = 171
     ' s15g002p: the other data version's 'by cheque' 002's ExportToXmlPohodaDLvp writes as creditcard
     <Browsable(False)> <Description("Šekom")> Šekov = 172
+    ' s17g002pd: the other version's payment form 002's TlacakNevysporiadanychUhrad follows from a proforma's payment
+    <System.ComponentModel.Browsable(False)> PDP = 173
 End Enum
 Public Enum eFormaUhradyOrg
     ''' <summary>
@@ -480,6 +482,8 @@ Public Enum eDruhPlatidla
     <Description("Centové vyrovnanie")> CentoveVyrovnanie = 91
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> _0_BezPlatidla = 99
+    ' s17g002pd: the other version's tender 002's TlacakPokladnicnyDoklad tests beside cash (HOT)
+    <System.ComponentModel.Browsable(False)> Sklad = 92
 End Enum
 
 Public Enum eEshopStavProduktu

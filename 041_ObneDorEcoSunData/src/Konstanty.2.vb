@@ -17,11 +17,29 @@ Public Enum eTypParamFADL
     DL_CZ = 9
     DL_DE = 10
     DL_HU = 11
+    ' s17g002pd: the other version's print-parameter kinds 002's rptFVDL picks by print id (no stored rows of these kinds here)
+    <System.ComponentModel.Browsable(False)> FVS = 12
+    <System.ComponentModel.Browsable(False)> FV = 13
+    <System.ComponentModel.Browsable(False)> LIST = 14
+    <System.ComponentModel.Browsable(False)> DODACI = 15
+    <System.ComponentModel.Browsable(False)> DODACIFAK = 16
+    <System.ComponentModel.Browsable(False)> DODACIVSTFAK = 17
+    <System.ComponentModel.Browsable(False)> FZAL = 18
+    <System.ComponentModel.Browsable(False)> LSD = 19
+    <System.ComponentModel.Browsable(False)> VYST_FAKT = 20
+    <System.ComponentModel.Browsable(False)> UCTENKA = 21
+    <System.ComponentModel.Browsable(False)> FAKTURAKZ = 22
+    <System.ComponentModel.Browsable(False)> DANDOKLADKZ = 23
 End Enum
 
 Public Enum eTypParamOPF
     PF
     OBJ
+    ' s17g002pd: the other version's kinds 002's rptOV (order/PV prints) and rptOD (private/business person) pick by print id
+    <System.ComponentModel.Browsable(False)> eTypeOV = 2
+    <System.ComponentModel.Browsable(False)> eTypePV = 3
+    <System.ComponentModel.Browsable(False)> FO = 4
+    <System.ComponentModel.Browsable(False)> PO = 5
 End Enum
 
 ''' <summary>
@@ -35,6 +53,11 @@ Public Enum eTypParamInternyDoklad
 
     PI = 1
 
+    ' s17g002pd: the other version's kinds 002's rptInternyDoklad picks by print id
+    <System.ComponentModel.Browsable(False)> Intern = 2
+    <System.ComponentModel.Browsable(False)> Objednavka = 3
+    <System.ComponentModel.Browsable(False)> Navratka = 4
+    <System.ComponentModel.Browsable(False)> PrevodzkovySoubor = 5
 End Enum
 
 Public Enum eTypPripomienky
@@ -49,6 +72,8 @@ End Enum
 Public Enum eTypZJO
     Odplatne
     Bezodplatne
+    ' s17g002pd: the other version's returnable packaging kind (002 TlacakFV: its own column index 2)
+    <System.ComponentModel.Browsable(False)> eVratne = 2
 End Enum
 
 ''' <summary>
@@ -261,6 +286,8 @@ Public Enum eTypZbernyDoklad
     <System.ComponentModel.Browsable(False)> ZberVoVŠeobecný = 71
     <System.ComponentModel.Browsable(False)> Pevny = 72
     <System.ComponentModel.Browsable(False)> VP = 73
+    ' s17g002pd: the other version's packaging collective document (002 TlacakFV prints its returnable packaging)
+    <System.ComponentModel.Browsable(False)> eObal = 74
 End Enum
 
 Public Enum eTypZbernaPolozka
@@ -1416,4 +1443,12 @@ Public Enum eTpoh
     ' s15g002p: the other data version's movement kinds 002's uPanelPredkontacie shows the stock side only for
     <System.ComponentModel.Browsable(False)> PP = 1180
     <System.ComponentModel.Browsable(False)> ZrusenieOS = 1181
+    ' s17g002pd: the other version's movement kinds 002's BRILETOR export (ExportToXmlBRILETOR, TlacakBRILETOR.5) sorts movements by
+    <System.ComponentModel.Browsable(False)> BRILETOR_Prijem = 1200
+    <System.ComponentModel.Browsable(False)> BRILETOR_Vydaj = 1201
+    <System.ComponentModel.Browsable(False)> BeznyPohyb = 1202
+    <System.ComponentModel.Browsable(False)> ZlyPohyb = 1203
+    <System.ComponentModel.Browsable(False)> Prevodky = 1204
+    <System.ComponentModel.Browsable(False)> Prijemky = 1205
+    <System.ComponentModel.Browsable(False)> Vydajky = 1206
 End Enum

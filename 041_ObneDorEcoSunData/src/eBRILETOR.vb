@@ -11,4 +11,8 @@ Public Enum eBRILETOR
     OpravnenieNaDistribuciu = 2
     <Description("Žiadne")>
     Ziadne = 0
+    ' s17g002pd: the other version's issue forms 002's ExportToXmlBRILETOR writes as turnover kinds 2/3/4
+    <System.ComponentModel.Browsable(False)> Kladna = 3
+    <System.ComponentModel.Browsable(False)> Chybna = 4
+    <System.ComponentModel.Browsable(False)> Nepouzitelny = 5
 End Enum

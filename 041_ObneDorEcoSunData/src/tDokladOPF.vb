@@ -29,6 +29,8 @@ Partial Public Class tDokladOPF
         <Description("Uhradená")> Uhradene = 30
         ' s15g002n: the Roofing state that fills the items' zero corrections (002 EditODPFV)
         <Browsable(False)> <Description("Zmena položiek")> ZmenaPoloziek = 31
+        ' s17g002pd: the other version's state 002's TlacakODPFV gives the source order after printing its copy
+        <Browsable(False)> <Description("Kópia vytlačená")> KopiaVytlacena = 32
     End Enum
 
     ''' <summary>

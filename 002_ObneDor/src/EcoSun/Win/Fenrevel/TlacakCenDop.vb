@@ -51,7 +51,7 @@ Partial Public Class TlacakCenDop
 
     Public Overrides Sub ChcemPridatVlastne()
         ' No custom layout is registered while the tree item is being copied.
-        If oTlacakTree.TypStav <> TlacakForm.Stav.Okopirujem Then
+        If oTlacakTree.TypStav <> eTypStav.Okopirujem Then
             Select Case oTlacakTree.ParentIndex
                 Case 271 ' TU SU BEZNE FORMULARE ktore maju vlastne REPX 
                     PridajVlastne(oTlacakTree, "RPT_FENREVEL_CenDop")

@@ -73,7 +73,7 @@ Public Class TlacakDLKomponenty
 
 
     Public Overrides Sub ChcemPridatVlastne()
-        If oTlacakTree.TypStav = ObneDor.EcoSun.Data.eTypStav.Doklad Then
+        If oTlacakTree.TypStav = eTypStav.Doklad Then
             Select Case Me.oTlacakTree.ParentIndex
                 Case 1500
                     Me.PridajVlastne(Me.oTlacakTree, "RPT_FENREVEL_TlacKomponentov")

@@ -222,7 +222,7 @@ Public Class TlacakFV
                 Dim lFilters As CriteriaOperator =
                     CriteriaOperator.Parse("GetMonth(DokladFS.Datum) = ? And DokladFS.Tpoh = ? And (DokladFS.DL = True Or DokladFS.FA = True) And ObalPolozka Is Not Null And ObalPolozka.SkladKarta.Katalog.ZalohovanyJednorazovyObal = True",
                                            lParams.Mesiac,
-                                           If(lParams.Agenda = "FV", eTpoh.eFakturaVydana, eTpoh.eFakturaPrijata))
+                                           If(lParams.Agenda = "FV", eTpoh.VE, eTpoh.PE))
                 ' Rows are keyed by the trimmed EAN, so items that share an EAN are summed into
                 ' one line. The ordinal comparer sorts the output by EAN and ignores Option
                 ' Compare Text.
@@ -498,11 +498,11 @@ Public Class TlacakFV
         End If
 
         Select Case pTriedenie
-            Case eTriedeniePolozieDokladu.ePoradieRiadku
+            Case eTriedeniePolozieDokladu.PorCislo
                 lKritereum = "PoradieRiadku"
-            Case eTriedeniePolozieDokladu.eCislo
+            Case eTriedeniePolozieDokladu.CisloTovaru
                 lKritereum = "Katalog.Cislo"
-            Case eTriedeniePolozieDokladu.eNazov
+            Case eTriedeniePolozieDokladu.NazovTovaru
                 lKritereum = "Katalog.Nazov"
         End Select
         For Each lDoklad As tDokladVE In rpt.rpt.DataSource

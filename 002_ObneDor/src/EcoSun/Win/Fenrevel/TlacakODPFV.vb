@@ -352,7 +352,7 @@ Public Class TlacakODPFV
 
         ' Lines without a stock card or with a non-kit card add nothing. With the
         ' null-conditional, a missing card compares as Nothing, which If treats as False.
-        If zaznam.SkladKarta?.Typ = eTypKarty.Kitova_karta Then
+        If zaznam.SkladKarta?.Typ = eTypKarty.Sada Then
             For Each Kom In zaznam.SkladKarta.Komponenty
                 ' Rows are matched by component Oid, so the same component from different kits or
                 ' orders adds into one row. The search is linear, once per component.

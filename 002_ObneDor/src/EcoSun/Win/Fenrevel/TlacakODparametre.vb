@@ -30,7 +30,7 @@ Public Class TlacakODparametre
     Public Sub New(lParamParEcoSun As TlacakParametreEcoSun, lstruTlacakTree As TlacakForm.TlacakTreeItem, lAplikaciaWinEcoSun As AplikaciaWinEcoSun)
         MyBase.New(lParamParEcoSun, lstruTlacakTree, lAplikaciaWinEcoSun)
         InitializeComponent()
-        TypParametrov = Global.ObneDor.EcoSun.Data.eGroupNastavenieTlace.ParametreOD
+        TypParametrov = eGroupNastavenieTlace.ParametreOD
         Call Inicializacia()
     End Sub
 

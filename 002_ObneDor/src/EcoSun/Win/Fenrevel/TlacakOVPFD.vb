@@ -37,8 +37,8 @@ Public Class TlacakOVPFD
 
         ' If oParamPreTlacak is Nothing or its path is empty, the null-conditional chain gives no
         ' True, so the global PDF path is used instead.
-        Dim cesta = If(TlacakEcoSun.parentTlacakParam.oParamPreTlacak?.CestaPreGenerovaniePDF.IsNotEmpty(),
-                       (CType(parentTlacakParam, TlacakParametreEcoSun)).oParamPreTlacak.CestaPreGenerovaniePDF,
+        Dim cesta = If(parentTlacakParam.oParamPreTlacak?.CestaPreGenerovaniePDF.IsNotEmpty(),
+                       parentTlacakParam.oParamPreTlacak.CestaPreGenerovaniePDF,
                        oAplikaciaWin.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.CestaPreGenerovaniePDF)
 
         Dim ParObj As New ReportParObjEcoSun With {.idTlace = oTlacakTree.ParentIndex}
@@ -171,11 +171,11 @@ Public Class TlacakOVPFD
                 Case 171
                     ' Both cases query tDokladOVPFD and differ only in the flag filter and the
                     ' number column shown.
-                    Win.SpolFun.BindXpoGridLookup(BGridLookUpEditRegistracnyList, "CisloPF",
+                    Fw.Win.SpolFun.BindXpoGridLookup(BGridLookUpEditRegistracnyList, "CisloPF",
                                              New XPServerCollectionSourceSun(Uow, GetType(tDokladOVPFD), CriteriaOperator.Parse($"{NameOf(tDokladOVPFD.PF)} = ?", True), False),
                                              "", New String() {"CisloPF", "Organizacia.Nazov"}, Nothing, 0, "")
                 Case 172, 173, 174, 175
-                    Win.SpolFun.BindXpoGridLookup(BGridLookUpEditRegistracnyList, "CisloOBJ",
+                    Fw.Win.SpolFun.BindXpoGridLookup(BGridLookUpEditRegistracnyList, "CisloOBJ",
                                              New XPServerCollectionSourceSun(Uow, GetType(tDokladOVPFD), CriteriaOperator.Parse($"{NameOf(tDokladOVPFD.OBJ)} = ?", True), False),
                                              "", New String() {"CisloOBJ", "Organizacia.Nazov"}, Nothing, 0, "")
             End Select

@@ -85,7 +85,7 @@ Public Class TlacakOVparametre : Inherits TlacakBaseFenrevel : Implements iTlacD
 
         'postfix a koncovka obrazku
 
-        Dim xpcsPostfix As New XPServerCollectionSourceSun(CType(Uow, Session), GetType(tPostfixObrazky))
+        Dim xpcsPostfix As New XPServerCollectionSourceSun(CType(Uow, DevExpress.Xpo.Session), GetType(tPostfixObrazky))
         BindXpoGridLookup(BGridLookUpEditPostfix, "Text", xpcsPostfix, "PostfixObrazku!", {"Text", "Popis"}, ParaTlaDoklo)
         BindXpoTextEdit(BTextEditKoncovka, "KoncovkaObrazkuSuboru", ParaTlaDoklo, ParaTlaDoklo)
 

@@ -84,7 +84,7 @@ Public Class TlacakObalyParametre
                                                                    " And DokladFS.Tpoh = ?",
                                                                    lMesiac,
                                                                    True,
-                                                                   If(lAgenda = "FV", eTpoh.Faktura, eTpoh.Dosla))
+                                                                   If(lAgenda = "FV", eTpoh.VE, eTpoh.PE))
         Return lCriteria
     End Function
 

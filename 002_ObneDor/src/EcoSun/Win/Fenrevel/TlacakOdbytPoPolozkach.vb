@@ -31,14 +31,14 @@ Namespace EcoSun.Win.Fenrevel
 
         Public Shared Function PripravData(ByVal view As GridView) As DataTable
             Dim dt As New DataTable("OdbytPoPolozkach")
-            For Each str In New String() {"Sklad", _
+            For Each str As String In New String() {"Sklad", _
                                           "Cislo", _
                                           "Nazov", _
                                           "Skupina", _
                                           "HS"}
                 dt.Columns.Add(str, GetType(String))
             Next
-            For Each str In New String() {"Mnozstvo_DL", _
+            For Each str As String In New String() {"Mnozstvo_DL", _
                                           "CenaBezDph_DL", _
                                           "CenaDph_DL", _
                                           "Mnozstvo_FA", _

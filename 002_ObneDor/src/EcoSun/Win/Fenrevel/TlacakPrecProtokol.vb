@@ -140,7 +140,7 @@ Public Class TlacakPrecProtokol
     End Sub
 
     Public Overrides Sub ChcemPridatVlastne()
-        If Me.oTlacakTree.TypStav <> TlacakForm.ePocitadloAction.PActParent Then
+        If Me.oTlacakTree.TypStav <> eTypStav.PActParent Then
             Select Case Me.oTlacakTree.ParentIndex
                 Case 343
                     PridajVlastne(Me.oTlacakTree, "RPT_FENREVEL_PrecenProtokol")
@@ -224,7 +224,7 @@ Public Class TlacakPrecProtokol
         ' The picker lists only documents with FA set to True.
         Dim lcrit As CriteriaOperator = CriteriaOperator.Parse("FA = ?", True)
         Dim lColl As XPServerCollectionSourceSun = New XPServerCollectionSourceSun(uow, GetType(tDokladVE), lcrit, False)
-        SpolFun.BindXpoGridLookup(Me.BGridLookUpEditRegistracnyList, "Cislo", lColl, , New String() {"Cislo", "Organizacia.Nazov"})
+        SpolFun.BindXpoGridLookup(Me.BGridLookUpEditRegistracnyList, "Cislo", lColl, "", New String() {"Cislo", "Organizacia.Nazov"})
 
     End Sub
 

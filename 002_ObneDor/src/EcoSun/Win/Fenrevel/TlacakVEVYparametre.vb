@@ -35,7 +35,7 @@ Public Class TlacakVEVYparametre
 
     Private Sub Inicializacia()
 
-        paramTlacDoklad = DirectCast(oAplikaciaWin.AplikaciaDataObneDor, Data.AplikaciaDataEcosun).Nastavenia.NastFenrevelTlacParam.ParamTlacDokladVEVY
+        paramTlacDoklad = DirectCast(oAplikaciaWin.AplikaciaDataEcoSun, Data.AplikaciaDataEcosun).Nastavenia.NastFenrevelTlacParam.ParamTlacDokladVEVY
 
         ' Uses the same unit of work that owns the settings object, so the commit in LostPage
         ' saves these edits.

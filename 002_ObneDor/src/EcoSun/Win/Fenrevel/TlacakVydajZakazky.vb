@@ -44,7 +44,7 @@ Public Class TlacakVydajZakazky
 
     Public Overrides Sub ChcemPridatVlastne()
 
-        If Me.oTlacakTree.TypStav() = eTypStav.Report Then
+        If Me.oTlacakTree.TypStav = eTypStav.Report Then
             Select Case oTlacakTree.ParentIndex
                 Case eTreeReport.VydajZakazky_150
                     ' Keep this layout name identical to the one in Tlac, so custom versions

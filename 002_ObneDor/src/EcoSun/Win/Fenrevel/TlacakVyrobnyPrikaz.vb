@@ -110,7 +110,7 @@ Public Class TlacakVyrobnyPrikaz
     End Function
 
     Public Overrides Sub ChcemPridatVlastne()
-        If Me.oTlacakTree.TypStav = TlacakForm.eTypStav.Report Then
+        If Me.oTlacakTree.TypStav = eTypStav.Report Then
             Select Case Me.oTlacakTree.ParentIndex
                 Case 306
                     MyBase.PridajVlastne(Me.oTlacakTree, "RPT_FENREVEL_VyrobnyPrikazD")
@@ -217,7 +217,7 @@ Public Class TlacakVyrobnyPrikaz
                         lTypVP.Typ = vp.Typ
                         ' Each item adds one price and is not multiplied by a quantity. An unknown
                         ' Neviazany flag counts as False, so the catalog price is used.
-                        lTypVP.Hodnota += (From pol As tVyrobnyPrikazPol In vp.PolozkyVP Select If(pol.SkladKarta?.Sklad?.Neviazany, pol.SkladKarta.CenaBezDph1Neviazana, If(pol.SkladKarta Is Nothing, pol.Katalog.CenaBezDph1, pol.SkladKarta.Katalog.CenaBezDph1))).Sum
+                        lTypVP.Hodnota += (From pol As tVyrobnyPrikazPol In vp.PolozkyVP Select If(pol.SkladKarta?.Sklad?.Neviazany, pol.SkladKarta.CenaBezDph1, If(pol.SkladKarta Is Nothing, pol.Katalog.CenaBezDph1, pol.SkladKarta.Katalog.CenaBezDph1))).Sum
                         lTypVP.VyrobnePrikazy = New List(Of tVyrobnyPrikaz) From {vp}
                         ' When summing by type, the type row keeps the value total but lists no
                         ' orders.
@@ -226,7 +226,7 @@ Public Class TlacakVyrobnyPrikaz
                         End If
                         lTlacakVP.Add(lTypVP)
                     Else
-                        lTypVP.Hodnota += (From pol As tVyrobnyPrikazPol In vp.PolozkyVP Select If(pol.SkladKarta?.Sklad?.Neviazany, pol.SkladKarta.CenaBezDph1Neviazana, If(pol.SkladKarta Is Nothing, pol.Katalog.CenaBezDph1, pol.SkladKarta.Katalog.CenaBezDph1))).Sum
+                        lTypVP.Hodnota += (From pol As tVyrobnyPrikazPol In vp.PolozkyVP Select If(pol.SkladKarta?.Sklad?.Neviazany, pol.SkladKarta.CenaBezDph1, If(pol.SkladKarta Is Nothing, pol.Katalog.CenaBezDph1, pol.SkladKarta.Katalog.CenaBezDph1))).Sum
                         ' Without summing, every order of the type is listed under the first one's
                         ' row.
                         If Not lSumovaťZaTyp Then

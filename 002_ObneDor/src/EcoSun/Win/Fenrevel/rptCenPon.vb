@@ -65,7 +65,7 @@ Public Class rptCenPon
         ' This overwrites the postfix on the cached settings object for the rest of the run; it
         ' becomes Nothing when no postfix has the description "Obrazok".
         If (oAplikaciaData.SpolocneAppData.Alderio) Then
-            RptParDoklad.PostfixObrazku = (From x In uow.Query(Of Fw.Data.tPostfixObrazky)()
+            RptParDoklad.PostfixObrazku = (From x In CType(uow, EcoSun.Data.UnitOfWorkEcoSun).Query(Of Fw.Data.tPostfixObrazky)()
                                            Where x.Popis = "Obrazok").FirstOrDefault
         End If
         Return Helper.VratObrazokCesta(nazovObraz, subdir, RptParDoklad.KoncovkaObrazkuSuboru, RptParDoklad.PostfixObrazku)

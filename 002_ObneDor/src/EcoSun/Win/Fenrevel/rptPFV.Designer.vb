@@ -223,7 +223,7 @@ Class rptPFV
             typ = 1   ' PFV vo valute
         End If
 
-        XpCollectionParamTlacOPF.Criteria = CriteriaOperator.Parse($"({NameOf(tParTlac.TypParametrov)} = ?) And ({NameOf(tParTlac.Uzivatel)} = ?)", typ, oAplikaciaData.AktualnyUzivatel.Oid)
+        XpCollectionParamTlacOPF.Criteria = CriteriaOperator.Parse($"({NameOf(tParTlacDokladODPFV.TypParametrov)} = ?) And ({NameOf(tParTlacDokladODPFV.Uzivatel)} = ?)", typ, oAplikaciaData.AktualnyUzivatel.Oid)
         XpCollectionParamTlacOPF.Session = uow
 
     End Sub
