@@ -297,6 +297,8 @@ Public Enum eTypZbernaPolozka
     ' s13g021c: collective-invoice lines of 021 GenerovanieZbernychFaktur: a note taken over from a non-stock line, a plain line from a taken-over stock card
     <System.ComponentModel.Browsable(False)> PrevzataPoznamkaZNeskladovejPolozky = 30
     <System.ComponentModel.Browsable(False)> ObycajnaZPrevzatejSkladovejKarty = 40
+    ' s17g002pd: the other version's virtual collective line (002 TlacakBRILETOR leaves it out of the movements it reports)
+    <System.ComponentModel.Browsable(False)> Virtualna = 50
 End Enum
 
 Public Enum eSuhrnnyVykazStav
@@ -1062,6 +1064,9 @@ Public Enum eTypUkolovehoListka
     Standardny
     <System.ComponentModel.Description("Vypĺňaný skenovaním popri vyrábaní v reálnom čase")>
     SkenovanyPopriVyrabaniVRealnomCase
+    ' s17g002pd: the other version's wage-slip kinds 002's print forms select (TlacakFenrevelZGriduPivotPrehlady productivity: VeIn; TlacakVyroba: shaping slips)
+    <System.ComponentModel.Browsable(False)> VeIn = 10
+    <System.ComponentModel.Browsable(False)> TvarovaciUkolovyListok = 11
 End Enum
 
 Public Enum eTypZlavy

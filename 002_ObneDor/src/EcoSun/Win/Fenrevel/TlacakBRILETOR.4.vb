@@ -41,7 +41,7 @@ Partial Public Class TlacakBRILETOR
                           k.Katalog.ColnySadzobnik.BRILETOR And
                           k.DokladFS.Datum.Date >= pocDatum And
                           k.DokladFS.Datum.Date <= konDatum And
-                          k.TypZbernejPolozky <> eTypZbernejPolozky.Virtualna
+                          k.TypZbernejPolozky <> eTypZbernaPolozka.Virtualna
           Select New KartaBRILETOR With
                      {
                        .EANKarty = k.Katalog.EAN,

@@ -65,9 +65,9 @@ Namespace EcoSun.Win.Fenrevel
             For Each ch As tTlacakNepohyblivaZasoba In list
                 ' A card with no state row gets a stored balance of 0 from FirstOrDefault. The
                 ' movements up to the day within the month are then added to that stored balance.
-                ch.PocStavVMJ = kartyStav.Where(Function(k) k.OidKarty = ch.OidKarty).Select(Function(k) k.Stav).FirstOrDefault + VratMesacnePohybykDatumu(ch.OidKarty, pocDatum, If(rok1, uow1, Uow))
+                ch.PocStavVMJ = kartyStav.Where(Function(k) k.Oid = ch.OidKarty).Select(Function(k) k.Stav).FirstOrDefault + VratMesacnePohybykDatumu(ch.OidKarty, pocDatum, If(rok1, uow1, Uow))
 
-                ch.KonStavVMJ = kartyStav2.Where(Function(k) k.OidKarty = ch.OidKarty).Select(Function(k) k.Stav).FirstOrDefault + VratMesacnePohybykDatumu(ch.OidKarty, konDatum, If(rok1, uow1, Uow))
+                ch.KonStavVMJ = kartyStav2.Where(Function(k) k.Oid = ch.OidKarty).Select(Function(k) k.Stav).FirstOrDefault + VratMesacnePohybykDatumu(ch.OidKarty, konDatum, If(rok1, uow1, Uow))
             Next
 
             Return list

@@ -176,7 +176,7 @@ Partial Public Class TlacakPEDL
 
                 ' This reads the inner XtraReport's data source. Each row must be a tDokladPE and
                 ' each item a tPolFS, or the loop throws an InvalidCastException.
-                For Each lDokladFS As tDokladPE In DirectCast(DirectCast(rpt, ReportEcoSun).rpt, DevExpress.XtraReports.UI.XtraReportBase).DataSource
+                For Each lDokladFS As tDokladPE In DirectCast(DirectCast(rpt, ReportPrehladBaseEcoSun).rpt, DevExpress.XtraReports.UI.XtraReportBase).DataSource
                     For Each lPolozkaFS As tPolFS In lDokladFS.Polozky
                         lPolozkaFS.DataPreTlacPrijemky = New tPolDataPreTlacPrijemky(lDokladFS.Uow,
                                                                                      lPolozkaFS,

@@ -186,7 +186,7 @@ Partial Public Class TlacakVIparametre
         ' If the saved level was removed or never set, the first remaining level is chosen; when
         ' none remain, FirstOrDefault gives Nothing.
         If Not DataSpolFun.MaHodnotu(BImageComboBoxEditCenovaHladina.EditValue) Then
-            BImageComboBoxEditCenovaHladina.EditValue = BImageComboBoxEditCenovaHladina.Properties.Items.FirstOrDefault()
+            BImageComboBoxEditCenovaHladina.EditValue = BImageComboBoxEditCenovaHladina.Properties.Items.Cast(Of DevExpress.XtraEditors.Controls.ImageComboBoxItem)().FirstOrDefault()
         End If
     End Sub
     Public Overrides Sub PoShowGroup()

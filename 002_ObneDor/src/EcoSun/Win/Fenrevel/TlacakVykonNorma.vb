@@ -25,7 +25,7 @@ Public Class TlacakVykonNorma
     ''' </summary>
     Public Overrides Function Tlac(ByVal odkial As ObneDor.EcoSun.Win.eGroupNastavenieTlace, ByVal cotlacim As ObneDor.EcoSun.Win.eTypTlace) As Boolean
         Dim oReportHelper As New ReportHelperEcoSun(Me, {Fw.Win.eIDTlacitka.TlacPr_Naspat})
-        tempDirectory = oAplikaciaWin.AplikaciaData.Cesty.DefaultDir(Fw.Base.Cesty.eTypDefault.DefTlaceRep)
+        tempDirectory = oAplikaciaWin.AplikaciaData.Cesty.DefaultDir(Fw.Base.Cesty.eTypDefault.DefTlaceRep, Fw.Base.EnumDefDir.Predvoleny)
         Dim lPR As New ReportParObjEcoSun
         lPR.idTlace = oTlacakTree.ParentIndex
         ' The user's own layout name from the tree node goes into the report parameters along with

@@ -256,7 +256,7 @@ Public Class TlacakProvizie
         If pomRokStar IsNot Nothing Then
             Dim uowStary As Fw.Data.UnitOfWorkSun
             ' Old-year data is read through its own unit of work.
-            uowStary = SelneRix.Data.DatoveFunkcieSelnerix.DajUowRoka(pomRokStar, Uow, False, "1")
+            uowStary = DatoveFunkcieSelnerix.DajUowRoka(pomRokStar, Uow, False, "1")
 
             ' A document counts only when its date lies in the invoice range and its last payment
             ' date lies in the payment range. Both ends are inclusive and compared by day.
