@@ -41,7 +41,7 @@ Partial Class TlacakKomisPredaj
         Me.SeparatorControl1 = New DevExpress.XtraEditors.SeparatorControl()
         Me.LayoutControlItem3 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.EmptySpaceItem3 = New ObneDor.Fw.Win.bEmptySpaceItem()
-        Me.UPanelVyberObdobia1 = New ObneDor.EcoSun.Win.Fenrevel.uPanelVyberObdobia()
+        Me.UPanelVyberObdobia1 = New ObneDor.EcoSun.Win.uPanelVyberObdobia()
         Me.LayoutControlItemPanel = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.BCheckEditInternyPohyb = New ObneDor.Fw.Win.bCheckEdit()
         Me.LayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()

@@ -206,8 +206,8 @@ Public Class TlacakKomisPredaj
         End If
 
         Select Case Me.UPanelVyberObdobia1.GetSposobVyberuObdobia()
-            Case uPanelVyberObdobia.eSposobVyberuObdobia.ktOneMonth,
-                 uPanelVyberObdobia.eSposobVyberuObdobia.ktZoznamMonth
+            Case uPanelVyberObdobia.eSposobVyberuObdobia.Aktualne,
+                 uPanelVyberObdobia.eSposobVyberuObdobia.Vybrane
                 If (Me.oTlacakTree.ParentIndex = 232) Then
                     lHLavicka.NastavRiadkyPrehladuPoSkladoch(GetCheckedDodavatelia(), Me.BCheckEditInternyPohyb.Checked, skladOidList, Me.UPanelVyberObdobia1.VybraneObdobie)
                 Else
@@ -215,7 +215,7 @@ Public Class TlacakKomisPredaj
                 End If
                 ' Two-digit month text, e.g. 3 gives "03".
                 lHLavicka.VybranyMesiac = Me.UPanelVyberObdobia1.VybraneObdobie.ToString("D2")
-            Case uPanelVyberObdobia.eSposobVyberuObdobia.ktInterval
+            Case uPanelVyberObdobia.eSposobVyberuObdobia.Interval
                 If (Me.oTlacakTree.ParentIndex = 232) Then
                     lHLavicka.NastavRiadkyPrehladuPoSkladoch(GetCheckedDodavatelia(), Me.BCheckEditInternyPohyb.Checked, skladOidList, Me.UPanelVyberObdobia1.VybranyIntervalOd, Me.UPanelVyberObdobia1.VybranyIntervalDo)
                 Else
@@ -234,7 +234,7 @@ Public Class TlacakKomisPredaj
                     lHLavicka.VybranyMesiac = mesiacPoRoku.ToString("D2")
                 End If
             ' Year mode passes no period or dates to the row builders.
-            Case uPanelVyberObdobia.eSposobVyberuObdobia.ktRok
+            Case uPanelVyberObdobia.eSposobVyberuObdobia.Vsetky
                 If (Me.oTlacakTree.ParentIndex = 232) Then
                     lHLavicka.NastavRiadkyPrehladuPoSkladoch(GetCheckedDodavatelia(), Me.BCheckEditInternyPohyb.Checked, skladOidList)
                 Else
@@ -260,14 +260,14 @@ Public Class TlacakKomisPredaj
 
         If Not String.IsNullOrEmpty(Me.BCheckedComboBoxEditDodavatel.Properties.GetCheckedItems) Then
             ' The Tag of each combo item must hold the organization Oid as a Guid.
-            Dim checkedItems = Me.BCheckedComboBoxEditDodavatel.Properties.Items _
+            Dim checkedItems = Me.BCheckedComboBoxEditDodavatel.Properties.Items.Cast(Of DevExpress.XtraEditors.Controls.CheckedListBoxItem)() _
                 .Where(Function(i) i.CheckState = CheckState.Checked) _
                 .Select(Function(i) CType(i.Tag, Guid)).ToList()
             ' Checked Oids with no matching organization are dropped without notice.
             dodavateliaOrganizacie = (From o In New XPQuery(Of tOrganizacia)(Uow) Where checkedItems.Contains(o.Oid) Select o).ToList()
         Else
             'ak nie je vybrny konkretny dodavatel, berie sa prvy dodavatel pri komisnom predaji ako vo vytvarani karty...
-            dodavateliaOrganizacie = (From k In New XPQuery(Of tKarta)(Uow) Where k.Typ = eTypKarta.Naskladnenie_komisne And k.Katalog.HlavnyDodavatel IsNot Nothing Order By k.Katalog.HlavnyDodavatel.Organizacia.Nazov).Select(Function(k) k.Katalog.HlavnyDodavatel.Organizacia).Distinct.ToList
+            dodavateliaOrganizacie = (From k In New XPQuery(Of tKarta)(Uow) Where k.Typ = eTypKarty.Komis And k.Katalog.HlavnyDodavatel IsNot Nothing Order By k.Katalog.HlavnyDodavatel.Organizacia.Nazov).Select(Function(k) k.Katalog.HlavnyDodavatel.Organizacia).Distinct.ToList
         End If
         Return dodavateliaOrganizacie
     End Function

@@ -20,7 +20,7 @@ Partial Public Class TlacakZoznamPohybovFADL
         Dim qrDoklady As IQueryable(Of tDokladVE)
         qrDoklady = New DevExpress.Xpo.XPQuery(Of tDokladVE)(lUow) _
             .Where(Function(d) ((CType(d, tDokladFS).FA = True) OrElse (CType(d, tDokladFS).DL = True)) _
-                       AndAlso (CType(d, tDokladFenrevelShop).Tpoh = eTypPohybu.NakupFenrevelShop))
+                       AndAlso (CType(d, tDokladFenrevelShop).Tpoh = eTpoh.SHOP))
         ' FADL adds no filter here, because the base query already requires FA or DL.
         Select Case VlastnyEditObject.VyberFADL
             Case eVyberFADL.FA
@@ -59,7 +59,7 @@ Partial Public Class TlacakZoznamPohybovFADL
         ' ToList loads the matching documents, so the FA or DL narrowing below runs in memory.
         qrDoklady = New DevExpress.Xpo.XPQuery(Of tDokladVE)(lUow) _
                         .Where(Function(d) ((CType(d, tDokladFS).FA = True) OrElse (CType(d, tDokladFS).DL = True)) _
-                                   AndAlso (CType(d, tDokladFenrevelShop).Tpoh = eTypPohybu.NakupFenrevelShop)).ToList
+                                   AndAlso (CType(d, tDokladFenrevelShop).Tpoh = eTpoh.SHOP)).ToList
         Select Case VlastnyEditObject.VyberFADL
             Case eVyberFADL.FA
                 qrDoklady = qrDoklady.Where(Function(d) CType(d, tDokladFS).FA).ToList
