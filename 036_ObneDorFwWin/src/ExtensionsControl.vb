@@ -6,7 +6,7 @@ Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraLayout
 Imports DevExpress.XtraLayout.Utils
 
-Public Module ExtensionsControl
+Partial Public Module ExtensionsControl
     ''' <summary>
     ''' One shared instance of each provider serves every control. A marker must be cleared through
     ''' the matching method, because the two providers are separate and clearing one leaves a marker
