@@ -18,4 +18,16 @@ Partial Public Module ExtensionsControl
             Next
         Next
     End Sub
+
+    ''' <summary>
+    ''' s17g002pd: the same for one group given as base layout items (002 TlacakZoznamPohybovFADL's date group); with the
+    ''' overload above, such a group would otherwise match neither without a narrowing conversion.
+    ''' </summary>
+    <Extension()>
+    Public Sub SetVisibility(ByVal items As IEnumerable(Of BaseLayoutItem), ByVal visible As Boolean)
+        Dim visibility = ToVisibility(visible)
+        For Each item In items
+            item.Visibility = visibility
+        Next
+    End Sub
 End Module

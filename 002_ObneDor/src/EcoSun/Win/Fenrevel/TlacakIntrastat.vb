@@ -112,7 +112,7 @@ Partial Public Class TlacakIntrastat
     Me.BGridLookUpEditXno1.NoCriteriaAutoHodnota = False
     Me.BGridLookUpEditXno1.NoUpAndDown = False
     Me.BGridLookUpEditXno1.ParentObject = Nothing
-    Me.BGridLookUpEditXno1.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.ClearText)})
+    Me.BGridLookUpEditXno1.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
     Me.BGridLookUpEditXno1.Properties.NullText = "-"
     Me.BGridLookUpEditXno1.Properties.PopupView = Me.BGridLookUpEditXno1View
     Me.BGridLookUpEditXno1.Size = New System.Drawing.Size(554, 20)
