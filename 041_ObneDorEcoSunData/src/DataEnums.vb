@@ -476,6 +476,10 @@ Public Enum eCharakterCeny
     <System.ComponentModel.Browsable(False)> NakupnaCena = 45
     ' s16g002s: the issue-price character 002 GridEtikety recomputes a document price with
     <System.ComponentModel.Browsable(False)> Vydajova = 46
+    ' s17g002pd: the other version's price kinds 002's print parameter panels (TlacakPEDLparametre, TlacakPrecProtokol, TlacakVIparametre) test
+    <System.ComponentModel.Browsable(False)> PercentoNajODoplnku = 47
+    <System.ComponentModel.Browsable(False)> PodklProduktuNemaNastCenyAj = 48
+    <System.ComponentModel.Browsable(False)> ZakonCeny = 49
 End Enum
 
 #End Region
@@ -601,6 +605,8 @@ Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu
     ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden
     <System.ComponentModel.Browsable(False)> Faktura = 130
     <System.ComponentModel.Browsable(False)> ZaokruhlenieKDph = 131
+    ' s17g002pd: the other version's line of a component combination (002 TlacakObjednavkaKominov leaves it out of its sums)
+    <System.ComponentModel.Browsable(False)> KombinaciaKomponentov = 119
 End Enum
 
 ''' <summary>

@@ -17,11 +17,29 @@ Public Enum eTypParamFADL
     DL_CZ = 9
     DL_DE = 10
     DL_HU = 11
+    ' s17g002pd: the other version's print-parameter kinds 002's rptFVDL picks by print id (no stored rows of these kinds here)
+    <System.ComponentModel.Browsable(False)> FVS = 12
+    <System.ComponentModel.Browsable(False)> FV = 13
+    <System.ComponentModel.Browsable(False)> LIST = 14
+    <System.ComponentModel.Browsable(False)> DODACI = 15
+    <System.ComponentModel.Browsable(False)> DODACIFAK = 16
+    <System.ComponentModel.Browsable(False)> DODACIVSTFAK = 17
+    <System.ComponentModel.Browsable(False)> FZAL = 18
+    <System.ComponentModel.Browsable(False)> LSD = 19
+    <System.ComponentModel.Browsable(False)> VYST_FAKT = 20
+    <System.ComponentModel.Browsable(False)> UCTENKA = 21
+    <System.ComponentModel.Browsable(False)> FAKTURAKZ = 22
+    <System.ComponentModel.Browsable(False)> DANDOKLADKZ = 23
 End Enum
 
 Public Enum eTypParamOPF
     PF
     OBJ
+    ' s17g002pd: the other version's kinds 002's rptOV (order/PV prints) and rptOD (private/business person) pick by print id
+    <System.ComponentModel.Browsable(False)> eTypeOV = 2
+    <System.ComponentModel.Browsable(False)> eTypePV = 3
+    <System.ComponentModel.Browsable(False)> FO = 4
+    <System.ComponentModel.Browsable(False)> PO = 5
 End Enum
 
 ''' <summary>
@@ -35,6 +53,11 @@ Public Enum eTypParamInternyDoklad
 
     PI = 1
 
+    ' s17g002pd: the other version's kinds 002's rptInternyDoklad picks by print id
+    <System.ComponentModel.Browsable(False)> Intern = 2
+    <System.ComponentModel.Browsable(False)> Objednavka = 3
+    <System.ComponentModel.Browsable(False)> Navratka = 4
+    <System.ComponentModel.Browsable(False)> PrevodzkovySoubor = 5
 End Enum
 
 Public Enum eTypPripomienky
@@ -49,6 +72,8 @@ End Enum
 Public Enum eTypZJO
     Odplatne
     Bezodplatne
+    ' s17g002pd: the other version's returnable packaging kind (002 TlacakFV: its own column index 2)
+    <System.ComponentModel.Browsable(False)> eVratne = 2
 End Enum
 
 ''' <summary>
@@ -265,6 +290,8 @@ Public Enum eTypZbernyDoklad
     <System.ComponentModel.Browsable(False)> EET_HD = 74
     ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden
     <System.ComponentModel.Browsable(False)> PokladnicnyDoklad = 80
+    ' s17g002pd: the other version's packaging collective document (002 TlacakFV prints its returnable packaging)
+    <System.ComponentModel.Browsable(False)> eObal = 75
 End Enum
 
 Public Enum eTypZbernaPolozka
@@ -274,6 +301,8 @@ Public Enum eTypZbernaPolozka
     ' s13g021c: collective-invoice lines of 021 GenerovanieZbernychFaktur: a note taken over from a non-stock line, a plain line from a taken-over stock card
     <System.ComponentModel.Browsable(False)> PrevzataPoznamkaZNeskladovejPolozky = 30
     <System.ComponentModel.Browsable(False)> ObycajnaZPrevzatejSkladovejKarty = 40
+    ' s17g002pd: the other version's virtual collective line (002 TlacakBRILETOR leaves it out of the movements it reports)
+    <System.ComponentModel.Browsable(False)> Virtualna = 50
 End Enum
 
 Public Enum eSuhrnnyVykazStav
@@ -1039,6 +1068,9 @@ Public Enum eTypUkolovehoListka
     Standardny
     <System.ComponentModel.Description("Vypĺňaný skenovaním popri vyrábaní v reálnom čase")>
     SkenovanyPopriVyrabaniVRealnomCase
+    ' s17g002pd: the other version's wage-slip kinds 002's print forms select (TlacakFenrevelZGriduPivotPrehlady productivity: VeIn; TlacakVyroba: shaping slips)
+    <System.ComponentModel.Browsable(False)> VeIn = 10
+    <System.ComponentModel.Browsable(False)> TvarovaciUkolovyListok = 11
 End Enum
 
 Public Enum eTypZlavy
@@ -1436,4 +1468,12 @@ Public Enum eTpoh
     ' s15g002p: the other data version's movement kinds 002's uPanelPredkontacie shows the stock side only for
     <System.ComponentModel.Browsable(False)> PP = 1180
     <System.ComponentModel.Browsable(False)> ZrusenieOS = 1181
+    ' s17g002pd: the other version's movement kinds 002's BRILETOR export (ExportToXmlBRILETOR, TlacakBRILETOR.5) sorts movements by
+    <System.ComponentModel.Browsable(False)> BRILETOR_Prijem = 1200
+    <System.ComponentModel.Browsable(False)> BRILETOR_Vydaj = 1201
+    <System.ComponentModel.Browsable(False)> BeznyPohyb = 1202
+    <System.ComponentModel.Browsable(False)> ZlyPohyb = 1203
+    <System.ComponentModel.Browsable(False)> Prevodky = 1204
+    <System.ComponentModel.Browsable(False)> Prijemky = 1205
+    <System.ComponentModel.Browsable(False)> Vydajky = 1206
 End Enum
