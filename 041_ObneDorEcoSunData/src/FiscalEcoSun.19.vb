@@ -46,6 +46,8 @@ Partial Public Class FiscalEcoSun
         <System.ComponentModel.Browsable(False)> RemoteFiscal = 14
         <System.ComponentModel.Browsable(False)> THERMAL_PRINTER_ext = 15
         <System.ComponentModel.Browsable(False)> Casio2000VZ = 16
+        ' s17g002z: the other version's virtual eKasa (002 SelneRix shopZasuvkaStav shows no device totals for it); no driver of this kind in the build
+        <System.ComponentModel.Browsable(False)> eKasaVirtualna = 17
     End Enum
 
     Public Enum eEmulatorRezim

@@ -1231,6 +1231,8 @@ Public Enum eTypKarty
     <System.ComponentModel.Browsable(False)> Nezaradene = 176
     ' s17g002pb: the other data version's evidenced stock card, costed at purchase cost under Abse (002 TlacakRekapitulacia margin)
     <System.ComponentModel.Browsable(False)> ZasobaEvidovana = 177
+    ' s17g002z: the other data version's food-product card kind (002 TlacakKarta's BRILETOR reports print only these unless Stepanow is set)
+    <System.ComponentModel.Browsable(False)> VyrobokPotravinaPohladavka = 178
 End Enum
 
 Public Enum eTypMJ

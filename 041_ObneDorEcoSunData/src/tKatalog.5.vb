@@ -412,6 +412,8 @@ Partial Public Class tKatalog : Inherits XpoEcoSunStav : Implements IOasisCeny, 
         ' s15g002q: the other data version's project card and recommended-catalogue-number variant (002 FormGenerovanieObjednavokZasoby, LorreRex)
         <System.ComponentModel.Browsable(False)> H_Projektu = 11
         <System.ComponentModel.Browsable(False)> N_doporucajuce_katalogove_cislo = 12
+        ' s17g002z: the other data version's final-production variant (002 EditDelenie lists the cards of it that are in stock)
+        <System.ComponentModel.Browsable(False)> VývrobaKonečný = 13
     End Enum
 
     ''' <summary>

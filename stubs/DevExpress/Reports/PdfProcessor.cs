@@ -30,7 +30,7 @@ namespace DevExpress.Pdf
                 return new PdfDocument(n, this);
             }
         }
-        public void SaveDocument(string path) => File.WriteAllBytes(path, Stamped(Merged()));
+        public void SaveDocument(string path) { File.WriteAllBytes(path, Stamped(Merged())); EmbedAttachments(path); }
         internal byte[] Merged()
         {
             if (parts.Count == 0) return EmptyPdf();

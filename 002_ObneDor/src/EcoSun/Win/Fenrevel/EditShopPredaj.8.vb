@@ -308,7 +308,7 @@ Partial Public Class EditShopPredaj
             ' setting allows it, frozen discounts and generated "." lines.
             If lPolozka.SkladKarta.Katalog.NieZlavy AndAlso Not Me.AplikaciaDataEcoSun.Nastavenia.PocitacShop.UplatnitZlavyAjNaPolKdeKartaMaZapnuteNeuplatnovatZlavy Then Continue For
             If lPolozka.SkladKarta.Katalog.NieZlavyAkMnozstevna AndAlso lPolozka.ZlavaMnozstevnaPercento <> 0 Then Continue For
-            If Not Me.Uow.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.UplatDoklZlavuNaIndCennik AndAlso lPolozka.PovodCeny = tPol.ePovodCen.iny Then Continue For
+            If Not Me.Uow.AplikaciaDataEcoSun.Nastavenia.GlobalOasis.UplatDoklZlavuNaIndCennik AndAlso lPolozka.PovodCeny = ePovodCeny.Ind_Cenník Then Continue For
             If lPolozka.ZmrazenaZlava Then Continue For
             If (lPolozka.TypPolozky = tParagonPol.eTypPolozky.ZlavaIndividualna OrElse lPolozka.TypPolozky = tParagonPol.eTypPolozky.prirazka) AndAlso lPolozka.CisloPolozky = "." Then Continue For
 
@@ -378,7 +378,7 @@ Partial Public Class EditShopPredaj
         Me.Paragon.CenyNaKarte.PotlacitNastavenieGridu = True
 
         ' A switched price level takes precedence over the default prices.
-        If Not Me.Paragon.PrepnutaCenovaHladina = tKarta.eShopCenovaHladina.Ziadny Then
+        If Not Me.Paragon.PrepnutaCenovaHladina = eCenoveHladiny.Žiadna_cena Then
             Me.Paragon.NastavCenyNaKarte(Me.Paragon.PrepnutaCenovaHladina)
         Else
             Me.Paragon.NastavCenyNaKarte()

@@ -76,7 +76,7 @@ Partial Public Class TlacakKarta
                 Dim kartyZDatabazy = From k As tKarta In New XPQuery(Of tKarta)(Uow) Where zvoleneSkladyOid.Contains(k.Sklad.Oid)
 
                 ' Unless Stepanow is set, only VyrobokPotravinaPohladavka cards are printed.
-                If Uow.AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Stepanow = False Then kartyZDatabazy = From k As tKarta In kartyZDatabazy Where k.Typ = tKarta.eTypKarty.VyrobokPotravinaPohladavka
+                If Uow.AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Stepanow = False Then kartyZDatabazy = From k As tKarta In kartyZDatabazy Where k.Typ = eTypKarty.VyrobokPotravinaPohladavka
                 ' The group filter applies only when its layout item is visible and at least one
                 ' group is chosen. An empty selection means all groups.
                 If layTovSkupiny.Visibility = LayoutVisibility.Always AndAlso zvoleneTovaroveSkupiny.Any Then
@@ -228,7 +228,7 @@ Partial Public Class TlacakKarta
                         Case eTypZaznamuOPrijmeAVydaji.VE_pol, eTypZaznamuOPrijmeAVydaji.VE_datum
                             criteriaSumar = DoplnCriteria(criteriaSumar, DevExpress.Data.Filtering.CriteriaOperator.FromLambda(Of tPolFS)(Function(f As tPolFS) CType(f.DokladFS.Tpoh, Integer) = 200))
                     End Select
-                    If Uow.AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Stepanow = False Then criteriaSumar = DoplnCriteria(criteriaSumar, DevExpress.Data.Filtering.CriteriaOperator.FromLambda(Of tPolFS)(Function(f As tPolFS) f.SkladKarta.Typ = tKarta.eTypKarty.VyrobokPotravinaPohladavka))
+                    If Uow.AplikaciaDataEcoSun.SpolocneAppDataEcoSun.Stepanow = False Then criteriaSumar = DoplnCriteria(criteriaSumar, DevExpress.Data.Filtering.CriteriaOperator.FromLambda(Of tPolFS)(Function(f As tPolFS) f.SkladKarta.Typ = eTypKarty.VyrobokPotravinaPohladavka))
                     ' FilterGrid is set only for this print mode.
                     parentTlacakParam.objtParametreReport.FilterGrid = String.Format("{0};   {1}", stringObdobie, stringSklady)
                 End If

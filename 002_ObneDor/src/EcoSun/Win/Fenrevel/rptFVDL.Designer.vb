@@ -24,7 +24,7 @@ Partial Class rptFVDL
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
-        Dim resources As ComponentModel.ComponentResourceManager = New ComponentModel.ComponentResourceManager(GetType(rptCenPon))
+        Dim resources As ComponentModel.ComponentResourceManager = New ComponentModel.ComponentResourceManager(GetType(rptFVDL))
         Me.XpCollectionFirma = New ObneDor.Fw.Data.XPCollectionSunDisplay()
         Me.XpCollectionNastGlobal = New ObneDor.Fw.Data.XPCollectionSunDisplay()
         Me.XpCollectionParametreRPT = New ObneDor.Fw.Data.XPCollectionSunDisplay()

@@ -101,7 +101,7 @@ Public Class rptFVDL
 
         If Me.RptParDoklad.PriTlaciDoPdfSpojitSPdfPrilohami Then
             Dim prilohy = DirectCast(fv, tDokladFS).Prilohy.Cast(Of tPrilohaNpBase)()
-            prilohy.VytvorPdfDokument(pdfSubor, False)
+            VytvorPdfDokument(prilohy, pdfSubor, False)
             SpolFun.PodpisPdfCertifikatom(pdfSubor, Me.oAplikaciaData)
         End If
 
@@ -204,29 +204,29 @@ Public Class rptFVDL
 
 
         If Me.oMemoryParametreRpt.oReportParObj.idTlace = 132 Then
-            typ = eTypParamFADL.FVS
+            typ = eTypParamFADL.FA
         ElseIf Me.oMemoryParametreRpt.oReportParObj.idTlace = 131 Then
-            typ = eTypParamFADL.FV
+            typ = eTypParamFADL.DL
         ElseIf Me.oMemoryParametreRpt.oReportParObj.idTlace = 135 Then
-            typ = eTypParamFADL.LIST
+            typ = eTypParamFADL.FA_ZM
         ElseIf Me.oMemoryParametreRpt.oReportParObj.idTlace = 136 Then
-            typ = eTypParamFADL.DODACI
+            typ = eTypParamFADL.FA_EN
         ElseIf Me.oMemoryParametreRpt.oReportParObj.idTlace = 137 Then
-            typ = eTypParamFADL.DODACIFAK
+            typ = eTypParamFADL.FA_DE
         ElseIf Me.oMemoryParametreRpt.oReportParObj.idTlace = 138 Then
-            typ = eTypParamFADL.DODACIVSTFAK
+            typ = eTypParamFADL.FA_HU
         ElseIf Me.oMemoryParametreRpt.oReportParObj.idTlace = 145 Then
-            typ = eTypParamFADL.FZAL
+            typ = eTypParamFADL.FA_RO
         ElseIf Me.oMemoryParametreRpt.oReportParObj.idTlace = 146 Then
-            typ = eTypParamFADL.LSD
+            typ = eTypParamFADL.FA_CZ
         ElseIf Me.oMemoryParametreRpt.oReportParObj.idTlace = 139 Then
-            typ = eTypParamFADL.VYST_FAKT
+            typ = eTypParamFADL.DL_EN
         ElseIf Me.oMemoryParametreRpt.oReportParObj.idTlace = 147 Then
-            typ = eTypParamFADL.UCTENKA
+            typ = eTypParamFADL.DL_CZ
         ElseIf Me.oMemoryParametreRpt.oReportParObj.idTlace = 148 Then
-            typ = eTypParamFADL.FAKTURAKZ
+            typ = eTypParamFADL.DL_DE
         ElseIf Me.oMemoryParametreRpt.oReportParObj.idTlace = 149 Then
-            typ = eTypParamFADL.DANDOKLADKZ
+            typ = eTypParamFADL.DL_HU
         End If
         ' Settings are stored per document type and per logged-in user. An idTlace that is not
         ' listed leaves typ at the enum's default value.

@@ -214,9 +214,9 @@ Partial Public Class uPanelGridShopPredaj
             End If
 
             Select Case ADE.Nastavenia.PocitacShop.ObrazovkaTyp
-                Case FiscalEcoSun.eTypObrazovky.Klasik
+                Case FiscalEcoSun.eTypObrazovky.Klasicka
                     pEditShopPredaj = New EditShopPredajKlasik(oAplikaciaWin, Me, pEditModShop, VratEditParagonOid(), Nothing, Me.SpracovanieDokladu, Nothing, "")
-                Case FiscalEcoSun.eTypObrazovky.Touch
+                Case FiscalEcoSun.eTypObrazovky.Dotykova
                     pEditShopPredaj = New EditShopPredajTouch(oAplikaciaWin, Me, pEditModShop, VratEditParagonOid(), Nothing, Me.SpracovanieDokladu, Nothing, "")
             End Select
 

@@ -210,7 +210,7 @@ Partial Public Class EditVE
         'každý nový bloček uvodný denny vklad
         uPanelGridShopFiscal.UvodnyDennyVklad(AplikaciaWin, FindForm())
 
-        Dim formShop As New EditShopPredajKlasik(AplikaciaWin, Nothing, EditShopPredaj.eEditModShop.Externy, Par.Oid, Doklad, EditShopPredaj.eSpracovanieDoklad.Desiatka,, vrateneUid)
+        Dim formShop As New EditShopPredajKlasik(AplikaciaWin, Nothing, EditShopPredaj.eEditModShop.Externy, Par.Oid, Doklad, EditShopPredaj.eSpracovanieDoklad.Desiatka, Nothing, vrateneUid)
         formShop.ShowDialog()
         CommitPriSave = False
         formShop.Dispose()

@@ -20,11 +20,11 @@ Partial Public Class ShopZasuvkaStav
         ' Only these three types set a caption. Any other type leaves the label with the text it
         ' already has.
         Select Case TypStavuOkno
-            Case ZasuvkaStav.eTyp.Rok
+            Case ZasuvkaStav.eTyp.Celkovy
                 SimpleLabelItemDenneData.Text = "Dáta za tento rok"
-            Case ZasuvkaStav.eTyp.OdPoslednejUzavierky
+            Case ZasuvkaStav.eTyp.Dnesny
                 SimpleLabelItemDenneData.Text = "Dáta od poslednej uzávierky"
-            Case ZasuvkaStav.eTyp.Uzavierka
+            Case ZasuvkaStav.eTyp.ZaUzavierku
                 ' With no closing passed in, the caption shows without a number rather than
                 ' failing on a null Uzavierka.
                 SimpleLabelItemDenneData.Text = $"Dáta za uzávierku{If(Uzavierka IsNot Nothing, $" č. {Uzavierka.CisloUzavierky}", String.Empty)}"
@@ -32,7 +32,7 @@ Partial Public Class ShopZasuvkaStav
 
         ' For a chosen closing, the "only today" option is hidden. It stays visible for every
         ' other type.
-        BLayoutControlItemLenDnesne.ContentVisible = TypStavuOkno <> ZasuvkaStav.eTyp.Uzavierka
+        BLayoutControlItemLenDnesne.ContentVisible = TypStavuOkno <> ZasuvkaStav.eTyp.ZaUzavierku
 
         EmptySpaceItemDataTrzbaP.Text = Stav.TrzbaP.ToCurrency
         EmptySpaceItemDataTrzbaV.Text = Stav.TrzbaV.ToCurrency
@@ -67,7 +67,7 @@ Partial Public Class ShopZasuvkaStav
         ' last row and the first row holds sales alone. For example, sales 100.00 plus invoice
         ' payments 20.00 show 120.00 in the eKasa first row, or in the last row otherwise.
         Select Case Fiscal.TypFiscal
-            Case eTypFiscal.eKasa, eTypFiscal.eKasaVirtualna
+            Case eTypFiscal.EFoxEKasa, eTypFiscal.FiskalProTX, eTypFiscal.FiskalProAndroid, eTypFiscal.TaxIS, eTypFiscal.Emulator, eTypFiscal.eKasaVirtualna
                 EmptySpaceItemFiscalPredajeT.Text = "Obrat celkom"
                 EmptySpaceItemFiscalVkladyT.Text = "Vklady"
                 EmptySpaceItemFiscalVyberyT.Text = "Výbery"
