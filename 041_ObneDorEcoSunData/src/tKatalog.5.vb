@@ -415,6 +415,8 @@ Partial Public Class tKatalog : Inherits XpoEcoSunStav : Implements IOasisCeny, 
         ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden: catalogue cards split by sub-warehouse
         <System.ComponentModel.Browsable(False)> KatalogovaPodskladova = 20
         <System.ComponentModel.Browsable(False)> Podskladova = 21
+        ' s17g002z: the other data version's final-production variant (002 EditDelenie lists the cards of it that are in stock)
+        <System.ComponentModel.Browsable(False)> VývrobaKonečný = 13
     End Enum
 
     ''' <summary>
