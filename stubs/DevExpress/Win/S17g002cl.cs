@@ -30,11 +30,4 @@ namespace DevExpress.XtraGrid
         public DevExpress.XtraGrid.Columns.GridColumn ColumnApplyTo { get; set; }
     }
 }
-namespace DevExpress.XtraEditors.Controls
-{
-    public partial class CheckedListBoxItemCollection
-    {
-        /// <summary>The items that pass the test (the collection enumerates its CheckedListBoxItems; 002's consignment windows filter them by Tag).</summary>
-        public System.Collections.Generic.IEnumerable<CheckedListBoxItem> Where(System.Func<CheckedListBoxItem, bool> predicate) => System.Linq.Enumerable.Where(System.Linq.Enumerable.Cast<CheckedListBoxItem>(this), predicate);
-    }
-}
+

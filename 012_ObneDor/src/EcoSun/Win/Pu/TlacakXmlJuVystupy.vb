@@ -25,7 +25,7 @@ Public Class TlacakXmlJuVystupy
     Public Sub New(lParamParEcoSun As TlacakParametreEcoSun, lstruTlacakTree As TlacakForm.TlacakTreeItem, lAplikaciaWinEcoSun As AplikaciaWinEcoSun)
         MyBase.New(lParamParEcoSun, lstruTlacakTree, lAplikaciaWinEcoSun)
         InitializeComponent()
-        Me.TypTlacenia = eTypTlaceniaTlacak.XmlOdpisy
+        Me.TypTlacenia = eTypTlaceniaTlacak.Report
         Me.tempDirectory = Me.AplikaciaData.Cesty.DefaultDir(Cesty.eTypDefault.sprievodky, EnumDefDir.Spolocny)
         ' PoShowGroup later replaces this unit of work with a new one.
         Me.Uow = New UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
@@ -46,7 +46,7 @@ Public Class TlacakXmlJuVystupy
                 ' From the owning panel, the panel's rows are printed. The exception is 512, whose
                 ' data is always rebuilt from the account and period selection.
                 If MyBase.JeToMojPanel() AndAlso Me.oTlacakTree.ParentIndex <> 512 Then
-                    Me.OdkialTlacim = eGroupNastavenieTlace.Panel
+                    Me.OdkialTlacim = eGroupNastavenieTlace.PodlaGridu
                 Else
                     PripravMainKolekciu(odkial)
                 End If
@@ -116,7 +116,7 @@ Public Class TlacakXmlJuVystupy
     ''' </summary>
     Public Overrides Sub ChcemPridatVlastne()
 
-        If Me.oTlacakTree.TypStav = eTypStav.uzivatelskyreport Then
+        If Me.oTlacakTree.TypStav = eTypStav.MaVlastne Then
             Select Case Me.oTlacakTree.ParentIndex
                 Case 110
                     MyBase.PridajVlastne(Me.oTlacakTree, "RPT_PU_PokladnaDokladNovyDM")
@@ -760,10 +760,10 @@ Public Class TlacakXmlJuVystupy
 
         Select Case Me.UPanelVyberObdobia1.GetSposobVyberuObdobia
             ' Nevybrane and JedenMesiac both give the single VybraneObdobie.
-            Case uPanelVyberObdobia.eSposobVyberuObdobia.Nevybrane, uPanelVyberObdobia.eSposobVyberuObdobia.JedenMesiac
+            Case uPanelVyberObdobia.eSposobVyberuObdobia.Aktualne, uPanelVyberObdobia.eSposobVyberuObdobia.Vybrane
                 lZoznamObdobi.Add(Me.UPanelVyberObdobia1.VybraneObdobie)
 
-            Case uPanelVyberObdobia.eSposobVyberuObdobia.Rok
+            Case uPanelVyberObdobia.eSposobVyberuObdobia.Vsetky
                 ' A calendar year always gives 1 to 12. Otherwise the list runs from 1 to
                 ' PocetObdobi, so PocetObdobi 15 gives 1 to 15.
                 If Me.Uow.AplikaciaData.ROT.AppRok.JeKalendarny Then
@@ -780,7 +780,7 @@ Public Class TlacakXmlJuVystupy
                         lZoznamObdobi.Add(i)
                     Next
                 End If
-            Case uPanelVyberObdobia.eSposobVyberuObdobia.IntervalObdobi
+            Case uPanelVyberObdobia.eSposobVyberuObdobia.Interval
                 Dim od, do_ As Integer
 
                 If Me.Uow.AplikaciaData.ROT.AppRok.JeKalendarny Then
@@ -952,8 +952,8 @@ Public Class TlacakXmlJuVystupy
                                 Select Ucet = Ucet.Ucet
                                 Distinct
 
-                    For Each ucet In qTemp.ToList.OrderBy(Function(x) x.Ucet)
-                        If Not String.IsNullOrEmpty(ucet.Ucet) Then Me.BCheckedComboBoxEditUcet.Properties.Items.Add(ucet.Ucet)
+                    For Each ucet In qTemp.ToList.OrderBy(Function(x) x)
+                        If Not String.IsNullOrEmpty(ucet) Then Me.BCheckedComboBoxEditUcet.Properties.Items.Add(ucet)
                     Next
                     ' An empty placeholder keeps the list from being empty, and DajZoznamUctov
                     ' skips it.
