@@ -39,7 +39,7 @@ Public Class TlacakXmlPuVystupy
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call.
-        TypTlacenia = eTypTlaceniaTlacak.XMLVýstupy
+        TypTlacenia = eTypTlaceniaTlacak.Report
         tempDirectory = AplikaciaData.Cesty.DefaultDir(ObneDor.Fw.Base.Cesty.eTypDefault.tmp, ObneDor.Fw.Base.EnumDefDir.Vytvorit)
         ' Used only until PoShowGroup replaces it.
         Uow = New UnitOfWorkEcoSun(oAplikaciaWin.AplikaciaData)
@@ -61,7 +61,7 @@ Public Class TlacakXmlPuVystupy
                     ' is already prepared. HlavnaKniha_Kniha is excluded because it always builds
                     ' its rows from the chosen accounts and periods.
                     If MyBase.JeToMojPanel() AndAlso Not oTlacakTree.ParentIndex = CInt(eTlacakTreeItemPuVystupy.HlavnaKniha_Kniha) Then
-                        OdkialTlacim = eGroupNastavenieTlace.UzSpracovane
+                        OdkialTlacim = eGroupNastavenieTlace.PodlaGridu
                     Else
                         Me.PripravMainKolekciu(odkial)
                     End If
@@ -129,7 +129,7 @@ Public Class TlacakXmlPuVystupy
     ''' in Tlac. The XML items have no report and are absent.
     ''' </summary>
     Public Overrides Sub ChcemPridatVlastne()
-        If oTlacakTree.TypStav = TlacakForm.TlacakTreeItem.eTypStav.UI Then
+        If oTlacakTree.TypStav = eTypStav.MaVlastne Then
             Select Case oTlacakTree.ParentIndex
                 Case CInt(eTlacakTreeItemPuVystupy.Pokladna_NovyDoklad)
                     PridajVlastne(oTlacakTree, "RPT_PU_PokladnaDokladNovyDM") 'tlac pokladnicneho lokladu DM'
@@ -609,9 +609,9 @@ Public Class TlacakXmlPuVystupy
 
         Select Case sposobVyberu
 
-            Case eSposobVyberuObdobia.Obdobie, eSposobVyberuObdobia.AktualneObdobie
+            Case eSposobVyberuObdobia.Vybrane, eSposobVyberuObdobia.Aktualne
                 ret.Add(Me.UPanelVyberObdobia1.VybraneObdobie)
-            Case eSposobVyberuObdobia.Rok
+            Case eSposobVyberuObdobia.Vsetky
                 ' A calendar year always has periods 1 to 12. Otherwise PocetObdobi sets the
                 ' count.
                 If Uow.AplikaciaData.ROT.AppRok.JeKalendarny Then
