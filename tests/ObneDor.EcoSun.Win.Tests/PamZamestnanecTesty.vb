@@ -122,7 +122,7 @@ Public Class PamZamestnanecTesty
     End Function
 
     ''' <summary>Presses the button; when the edit form opens, vypln fills it and Uložiť a zavrieť is pressed; waits until it closes.</summary>
-    Private Shared Sub Uloz(Of T As _frmEditDetail)(otvorene As List(Of String), tlacidlo As Action, vypln As Action(Of T))
+    Friend Shared Sub Uloz(Of T As _frmEditDetail)(otvorene As List(Of String), tlacidlo As Action, vypln As Action(Of T))
         Dim otvoreny As Boolean = False
         Using KedSaOtvori(Of T)(
             Sub(f)

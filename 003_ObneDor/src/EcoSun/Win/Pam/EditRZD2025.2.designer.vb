@@ -593,6 +593,13 @@ Partial Class EditRZD2025
         Me.BCalcEditBonusNaZaplUroky.EnterIndex = 0
         Me.BCalcEditBonusNaZaplUroky.EnterStop = False
         Me.BCalcEditBonusNaZaplUroky.HodnotaAutomatickyPamatat = False
+        ' The rest of the form (from this editor on) is in InitializeComponentPart2 to Part4, as in the other years' forms;
+        ' the lines below them are another version's layout (its LayoutControlItem16 holds an editor, not Prepočítať, and it
+        ' never adds BLayoutControl1 to the form), which the parts replace.
+        InitializeComponentPart2()
+        InitializeComponentPart3()
+        InitializeComponentPart4()
+        Exit Sub
         '
         'LayoutControlGroup1
         '
