@@ -108,6 +108,8 @@ Public Class FormParametrePrehladu
 
         <Description("Po dokladoch")>
         PoDokladoch = 2
+        ' s17g002mb: the other version's choice 002's bridge (MostikWinFenrevelDll.6 ZobrazGrid) tests for the plain overview; hidden
+        <System.ComponentModel.Browsable(False)> PoDatume = 3
     End Enum
 
     Public Function DajZvoleneSkladyOid() As List(Of Guid)

@@ -232,6 +232,9 @@ Public Enum TypExcelImportu
     NezaradeneUTZ = 410
     ' No import type chosen (014 EditImportXLS2, ImportExcel.2; another version's name).
     Nedefinovany = 401
+    ' s17g002mb: the other version's Fenrevel spreadsheet imports 002's bridge (MostikWinFenrevelDll.5 ImportZExceluOasis) starts; hidden, values of their own
+    <System.ComponentModel.Browsable(False)> POPIS_FAKTUR_SHOP = 430
+    <System.ComponentModel.Browsable(False)> ZAKAZKA = 431
     <System.ComponentModel.Browsable(False)> PamPriemerNaNahradu = XlsImportPriemeryNaNahrady ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
     <System.ComponentModel.Browsable(False)> PamDefiniciaZauctovania = xlsImportPamDefiniciaZauctovania
     <System.ComponentModel.Browsable(False)> NazovUctuZamestnanca = XlsImportNazovUctuZamestnanca

@@ -59,6 +59,16 @@ Public Enum eSaldoAgenda
     Havarijne_poistenie = 14
     <Description("eSrObma")>
     eSrObma = 15
+    ' s17g002mb: the other version's agendas 002's bridge (MostikWinFenrevelDll.5 ShowDoklad) opens a balance's source document by; hidden, values of their own
+    <System.ComponentModel.Browsable(False)> ODPFV = 20
+    <System.ComponentModel.Browsable(False)> ODPFV_nevyr = 21
+    <System.ComponentModel.Browsable(False)> PUFV = 22
+    <System.ComponentModel.Browsable(False)> PUFV_nevyr = 23
+    <System.ComponentModel.Browsable(False)> UHRP = 24
+    <System.ComponentModel.Browsable(False)> FAVY = 25
+    <System.ComponentModel.Browsable(False)> VRATKAVY = 26
+    <System.ComponentModel.Browsable(False)> PUBA = 27
+    <System.ComponentModel.Browsable(False)> IMPORT_FAKTURY = 28
     ' g012d: 012 TlacakPuSaldo's agendas (Minus = the other side, as FaktúryPrijaté is of FaktúryVystavené)
     Pokladna = 16
     PokladnaMinus = -16

@@ -141,7 +141,7 @@ Namespace EcoSun.Win.Fenrevel
             lEditDetailParametre.AplikaciaWin = lAplikaciaWin
             lEditDetailParametre.Uow = lMostikParams.ParentObject.Uow
             lEditDetailParametre.UseMyUow = True
-            lEditDetailParametre.EditObject = CType(lMostikParams.ParentObject, Fw.Data.XpoSun)
+            lEditDetailParametre.EditObject = CType(lMostikParams.ParentObject, Fw.Data.XPObjectBase)
             If TypeOf (lMostikParams.ParentObject) Is ObneDor.EcoSun.Data.tDokladVE Then
                 lEditDetailParametre.EditObjectType = GetType(ObneDor.EcoSun.Data.tDokladVE)
                 ltypFormEdit = GetType(EditVE)
@@ -300,8 +300,8 @@ Namespace EcoSun.Win.Fenrevel
             Dim lEditVE As EditVE = CType(Activator.CreateInstance(GetType(EditVE), New Object() {lParmDHS}), EditVE)
             Dim lVE As ObneDor.EcoSun.Data.tDokladVE = lEditVE.EditObject
             lVE.Organizacia = lMostikParams.ParentObject
-            lVE.FakturacnaAdresa = lMostikParams.ParentObject.FakturacnaAdresa
-            lVE.AdresaDorucenia = lMostikParams.ParentObject.PostovaAdresa
+            lVE.FakturacnaAdresa = CType(lMostikParams.ParentObject, ObneDor.EcoSun.Data.tOrganizaciaBase).FakturacnaAdresa
+            lVE.AdresaDorucenia = CType(lMostikParams.ParentObject, ObneDor.EcoSun.Data.tOrganizaciaBase).PostovaAdresa
             lVE.DL = True
             lVE.FA = False
             lEditVE.Show()
