@@ -156,7 +156,7 @@ Public Class TlacakIhlickovaTlacFenrevel
 
     Private Function PripravKolekciuNaTlac() As XPCollectionSunDisplay
         Dim lCollection As New XPCollectionSunDisplay(Uow,
-                                                      TypCollection(),
+                                                      TypCollection,
                                                       False)
         Select Case TypCollection
             Case GetType(EcoSun.Data.tDokladVE)
