@@ -92,7 +92,7 @@ Public Class TlacakFV
          .RozlozenieReportu = oTlacakTree.NazovRepxVlastne,
          .ParamTagRep = Nothing,
          .TypDokladu = eUdalostZaznamuTyp.tDokladFA,
-         .RozhodovaciParameter = CType(Me.parentTlacakParam.oParamPreTlacak?.RozhodovaciParameter, eFakturyZahranicie),
+         .RozhodovaciParameter = CType(Me.parentTlacakParam.oParamPreTlacak?.RozhodovaciParameter, Integer),
            .NeotvaratExportTlace = Me.parentTlacakParam?.NeotvaratExportTlace,
            .CestaPreGenerovaniePDF = lcestaPreGenerovaniePDF.AddBs
            }

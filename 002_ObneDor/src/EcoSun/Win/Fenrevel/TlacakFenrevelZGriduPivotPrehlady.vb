@@ -95,7 +95,7 @@ Public Class TlacakFenrevelZGriduPivotPrehlady
                 Case ePivotFENREVEL.ProduktivitaFENREVEL '151
                     lVrat = True
                     Me.Uow = New UnitOfWorkEcoSun(Me.oAplikaciaWin.AplikaciaData)
-                    Me.PivotCollection = New XPCollectionSun(Me.Uow, GetType(tUkolovyListok), False) With {._PageSize = 0}
+                    Me.PivotCollection = New XPCollectionSun(Me.Uow, GetType(tUkolovyListok), False) With {.TopReturnedObjects = 0}
                     ' Only VeIn listings are selected in the query, and ToList loads them before
                     ' they are added.
                     Me.PivotCollection.AddRange((From x In New XPQuery(Of tUkolovyListok)(Me.Uow) Where x.Typ = eTypUkol.VeIn).ToList())
