@@ -259,7 +259,8 @@ namespace DevExpress.Xpo
             if (oldOwner is PersistentBase o && o.collections.TryGetValue(coll.Name, out var oc) && oc.IsLoaded) oc.RemoveInternal(obj);
             if (newOwner is PersistentBase n && n.collections.TryGetValue(coll.Name, out var nc) && nc.IsLoaded) nc.AddInternal(obj);
         }
-        public bool IsNewObject(object theObject) => theObject is PersistentBase pb ? pb.isNew : GetKeyValue(theObject) == null;
+        // As in XPO, a loaded object whose key was changed is not found under its key: it is saved as a new row.
+        public bool IsNewObject(object theObject) => theObject is PersistentBase pb ? pb.isNew || pb.modifiedOld.ContainsKey(pb.ClassInfo.KeyProperty.Name) : GetKeyValue(theObject) == null;
         public bool IsObjectToSave(object theObject) => toSave.Contains(theObject);
         public bool IsObjectToSave(object theObject, bool includeParent) => IsObjectToSave(theObject);
         public bool IsObjectToDelete(object theObject) => toDelete.Contains(theObject);
@@ -735,6 +736,7 @@ namespace DevExpress.Xpo
                 foreach (var o in saved)
                 {
                     var pb = o as PersistentBase;
+                    if (pb != null && pb.modifiedOld.TryGetValue(pb.ClassInfo.KeyProperty.Name, out var oldKey) && identityMap.TryGetValue(MapKey(pb.ClassInfo, oldKey), out var was) && was == o) identityMap.Remove(MapKey(pb.ClassInfo, oldKey));
                     if (pb != null) { pb.isNew = false; pb.isSaving = false; pb.modifiedOld.Clear(); }
                     identityMap[MapKey(GetClassInfo(o), GetKeyValue(o))] = o;
                 }
