@@ -11,6 +11,9 @@ End Interface
 Public Enum eEmulatorRezim
     SK
     CZ
+    ' s17: the pilot mode 041's FiscalEcoSun.eEmulatorRezim names for 002's shop sale window; EcoSun checks that the two
+    ' enums stay equal
+    <System.ComponentModel.Browsable(False)> Pilot = 2
 End Enum
 
 Public Enum TypSadzbaDane
