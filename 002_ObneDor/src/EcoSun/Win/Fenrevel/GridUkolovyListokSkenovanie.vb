@@ -47,7 +47,7 @@ Public Class GridUkolovyListokSkenovanie
         ' source.
         If ADE.SpolocneAppDataEcoSun.Rallevik Then
             ' Deletion is disabled for every access level other than Povolen.
-            UPanelGridUkolListSken.VymazDisabled = Not ADE.AktualnyUzivatel.Pristup("FENREVEL_VymazSkenovanychUkolovychListkov") = Data.ePristup.Povolen
+            UPanelGridUkolListSken.VymazDisabled = Not ADE.AktualnyUzivatel.Pristup("FENREVEL_VymazSkenovanychUkolovychListkov") = Fw.Data.ePristup.Povolené
 
             UPanelGridUkolListSken.InitAsParent(tmpXpCollection, GetType(EditUkolovyListokSkenovanieRallevik), AplikaciaWin, False, False)
         End If

@@ -44,7 +44,7 @@ Public Class GridVyrobaGenerovatVPzOBJ
 
         ' This sets the filter on the caller's own collection, so the caller also sees only
         ' manufactured items afterwards.
-        Polozky.Filter = CriteriaOperator.Parse("SkladKarta.Typ = ?", eTypKarty.Vyrababa)
+        Polozky.Filter = CriteriaOperator.Parse("SkladKarta.Typ = ?", eTypKarty.Výrobok)
 
         PanelGridPolozky.DC_Postfix = "GenVP"
 

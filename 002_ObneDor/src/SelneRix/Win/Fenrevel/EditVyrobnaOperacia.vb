@@ -41,7 +41,7 @@ Public Class EditVyrobnaOperacia
         Me.BindXpoTextEdit(BTextEditKod, "Kod")
         Me.BindXpoTextEdit(BTextEditNazov, "Nazov")
         Me.BindXpoCheckEdit(BCheckEditZadavatRezy, "ZadavatRezy")
-        Me.BindXpoLookupView(BLookUpEditXnoTrieda, "IdSadzba", Me.GetView(Of SelneRix.Data.tPracaTrieda)(Nothing, Nothing), "Trieda!", New String() {"IDTriedy", "Sadzba", "$IdSadzba"}, 0)
+        Me.BindXpoLookupView(BLookUpEditXnoTrieda, "IdSadzba", Me.GetView(Of tPracaTrieda)(Nothing, Nothing), "Trieda!", New String() {"IDTriedy", "Sadzba", "$IdSadzba"}, 0)
         Me.BindXpoTextEdit(BMemoEditPopis, "Popis")
 
         Dim jeRallevik As Boolean = AplikaciaData.SpolocneAppData.Rallevik
