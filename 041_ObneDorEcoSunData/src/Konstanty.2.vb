@@ -1071,6 +1071,8 @@ Public Enum eTypUkolovehoListka
     ' s17g002pd: the other version's wage-slip kinds 002's print forms select (TlacakFenrevelZGriduPivotPrehlady productivity: VeIn; TlacakVyroba: shaping slips)
     <System.ComponentModel.Browsable(False)> VeIn = 10
     <System.ComponentModel.Browsable(False)> TvarovaciUkolovyListok = 11
+    ' s18a: the other version's name of the plain slip (002 GridUkolovyListok lists these; the scanned ones, Typ 1, have their own grid)
+    <System.ComponentModel.Browsable(False)> AkoProdukt = Standardny
 End Enum
 
 Public Enum eTypZlavy

@@ -32,6 +32,8 @@ Public Class tRallevikPlanVyroby
         <Browsable(False)> Nakup_KD_PC = 4
         <Browsable(False)> Objednavka_OV = 5
         <Browsable(False)> Vyroba_VO = 6
+        ' s18a: the other version's rows taken over from the app (002 EditRallevikPlanVyroby edits only these, and new rows)
+        <Browsable(False)> PrevzatyZApp = 7
     End Enum
 #End Region
 #Region "Property"

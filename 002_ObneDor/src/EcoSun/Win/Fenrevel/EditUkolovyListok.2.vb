@@ -111,7 +111,7 @@ Partial Public Class EditUkolovyListok
         End If
         If out IsNot Nothing Then
             ' Offers operations tied to this product plus operations with no product at all.
-            criteria = CriteriaOperator.Parse(String.Format("{0} = ? or isnull({1})", NameOf(tVyrobnaOperacia.Vyrobok), NameOf(tVyrobnaOperacia.Vyrobok)), out.Oid)
+            criteria = CriteriaOperator.Parse(String.Format("{0} = ? or isnull({1})", NameOf(tVykonovaNorma.Vyrobok), NameOf(tVykonovaNorma.Vyrobok)), out.Oid)
         Else
             ' With no product the filter is the constant False, so the operation list is empty.
             criteria = CriteriaOperator.Parse(False.ToString())
