@@ -7,5 +7,7 @@ namespace DevExpress.XtraEditors
         public Utils.HorzAlignment HorizontalAlignment { get; set; }
         public Utils.VertAlignment VerticalAlignment { get; set; }
         public bool ShowToolTips { get; set; } = true;
+        // s18a: the designer sets the layout control as the code control's style controller (002 GridVyrobnyPrikazDorraTix); kept as set
+        public IStyleController StyleController { get; set; }
     }
 }

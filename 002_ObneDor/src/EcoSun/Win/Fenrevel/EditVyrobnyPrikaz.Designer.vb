@@ -34,7 +34,7 @@ Partial Class EditVyrobnyPrikaz
         Me.BDateEditDatInv = New ObneDor.Fw.Win.bDateEdit()
         Me.BTextEditPopis = New ObneDor.Fw.Win.bTextEdit()
         Me.BLookUpTypDokladu = New ObneDor.Fw.Win.bLookUpEditXpc()
-        Me.BSearchLookUpEditZakazka = New ObneDor.EcoSun.Win.Fenrevel.bSearchLookUpEditLinqPripad()
+        Me.BSearchLookUpEditZakazka = New ObneDor.EcoSun.Win.bSearchLookUpEditLinqPripad()
         Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.LayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
         Me.LayoutControlItemTyp = New ObneDor.Fw.Win.bLayoutControlItem()

@@ -152,7 +152,7 @@ Public Class GridRallevikPlanVyroby
         Dim rule = New DevExpress.XtraEditors.FormatConditionRuleValue()
         rule.Appearance.FontStyleDelta = FontStyle.Bold
         rule.Condition = DevExpress.XtraEditors.FormatCondition.Equal
-        rule.Value1 = tRallevikPlanVyroby.eCharakter.Artikel
+        rule.Value1 = tRallevikPlanVyroby.eCharakter.Vyrobok
         formatRule.Rule = rule
         formatRule.Column = colCharakter
         Return formatRule

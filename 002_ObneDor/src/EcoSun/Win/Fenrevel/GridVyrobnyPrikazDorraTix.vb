@@ -35,7 +35,7 @@ Public Class GridVyrobnyPrikazDorraTix
     ''' <summary>
     ''' Unlike the open-order filter, this matches only the downloaded state, never NULL.
     ''' </summary>
-    Private ReadOnly CriteriaStiahnute As CriteriaOperator = CriteriaOperator.Parse($"{NameOf(tDoklad.StiahnutyScanStav)} = ?", tDoklad.eStavStiahnutyScan.STIAHNUTY_SCAN)
+    Private ReadOnly CriteriaStiahnute As CriteriaOperator = CriteriaOperator.Parse($"{NameOf(tDoklad.StiahnutyScanStav)} = ?", tDoklad.eStavStiahnutyScan.StiahnutyVP)
     ReadOnly Property CriteriaDokladyStiahnute As CriteriaOperator
         Get
             Return CriteriaStiahnute
@@ -45,7 +45,7 @@ Public Class GridVyrobnyPrikazDorraTix
     ''' A NULL scan state counts as not downloaded, so orders whose state was never set still
     ''' appear. The grid and the poller both use this one object, so changing it changes both.
     ''' </summary>
-    Private ReadOnly CriteriaNestiahnute As CriteriaOperator = CriteriaOperator.Parse($"({NameOf(tDoklad.StiahnutyScanStav)} = ?) Or (IsNull({NameOf(tDoklad.StiahnutyScanStav)}))", tDoklad.eStavStiahnutyScan.NIE_JE)
+    Private ReadOnly CriteriaNestiahnute As CriteriaOperator = CriteriaOperator.Parse($"({NameOf(tDoklad.StiahnutyScanStav)} = ?) Or (IsNull({NameOf(tDoklad.StiahnutyScanStav)}))", tDoklad.eStavStiahnutyScan.Nedefinovany)
     ReadOnly Property CriteriaDokladyNestiahnute As CriteriaOperator
         Get
             Return CriteriaNestiahnute

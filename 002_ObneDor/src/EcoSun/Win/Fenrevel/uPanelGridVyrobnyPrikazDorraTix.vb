@@ -42,7 +42,7 @@ Public Class uPanelGridVyrobnyPrikazDorraTix
     Private Sub BarButtonItemObnovit_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemObnovit.ItemClick
         If EditDoklad Is Nothing Then Exit Sub
         EditDoklad.StiahnutyScan = False
-        EditDoklad.StiahnutyScanStav = tDoklad.eStavStiahnutyScan.Nespracovane
+        EditDoklad.StiahnutyScanStav = tDoklad.eStavStiahnutyScan.Nedefinovany
         ' Both download flags are saved through the order's own unit of work before the refresh,
         ' so the grid reloads the reset state.
         EditDoklad.Uow.CommitChanges()

@@ -54,7 +54,7 @@ Partial Class EditPolVyrobnyPrikaz
         Me.RTFpanelPol = New ObneDor.Fw.Win.RTFpanel()
         Me.BButtonEditVyhladat = New ObneDor.Fw.Win.bButtonEdit()
         Me.lblMJ = New ObneDor.Fw.Win.bLabel()
-        Me.BSearchLookUpEditKarta = New ObneDor.SelneRix.Win.Fenrevel.bSearchLookUpEditKarta()
+        Me.BSearchLookUpEditKarta = New ObneDor.EcoSun.Win.Fenrevel.bSearchLookUpEditKarta()
         Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.BLookUpEditXpcSklad = New ObneDor.Fw.Win.bLookUpEditXpc()
         Me.BCalcEditNajdeneKusy = New ObneDor.Fw.Win.bCalcEdit()

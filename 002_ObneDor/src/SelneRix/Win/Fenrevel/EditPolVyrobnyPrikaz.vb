@@ -120,7 +120,7 @@ Public Class EditPolVyrobnyPrikaz
 
     Private Sub NastavDatumExpedicie()
         ' Only new items get the preset date. Existing items keep their stored date.
-        If EditMod <> efmNovy Then Return
+        If EditMod <> EditMod.Novy Then Return
         EditVyrobnyPrikazPol.DatumExpedicie = VratPoslednyPouzityDatumExpedicie()
     End Sub
 
