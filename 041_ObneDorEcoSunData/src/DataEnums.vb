@@ -580,6 +580,10 @@ Public Enum eCenoveHladiny
     <Browsable(False)> <Description("Veľkoobchod")> Velkoobchod = 71
     <Browsable(False)> <Description("S DPH")> S_DPH = 72
     <Browsable(False)> <Description("Distribútorská cena")> eDistributorskaCena = 73
+    ' s18z: levels of the other version that 002's FormVypocetZapozicek takes out of its price choice (none is offered here)
+    <Browsable(False)> <Description("Cena shop")> Oasis_CenaShop = 74
+    <Browsable(False)> <Description("Cena")> Cena = 75
+    <Browsable(False)> <Description("Základná bez DPH")> Zakladna_bez_DPH_nepouziva_sa = 76
 End Enum
 
 Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu

@@ -44,7 +44,7 @@ Namespace EcoSun.Win.Fenrevel
 
             Dim sHlaska As String = "Vytváram zoznam pre výpočet zápožičky"
 
-            If akoVyberat = eAkoGenerovatZapozicky.EVZ_VS_Zakazky_Jednu_TS Or akoVyberat = eAkoGenerovatZapozicky.EVZ_VS_Zakazky_JednoVS_TS Then
+            If akoVyberat = eAkoGenerovatZapozicky.Zakazky Or akoVyberat = eAkoGenerovatZapozicky.ZakazkyVyber Then
                 Dim jedenZoznam As List(Of Guid) = VratZafajknute(Me.BCheckedComboBoxEditZakazky, False)
                 Dim iPocet As Integer = jedenZoznam.Count
                 Dim iPokrok As Integer
@@ -61,7 +61,7 @@ Namespace EcoSun.Win.Fenrevel
                     RaiseEvent Priebeh(String.Format("Zákazku: {0}/{1} ", iPokrok, iPocet), String.Empty, String.Empty, iPokrok, True, False)
                     VyrobZoznamPredFa(sPeriod, dblqkarta)
                 Next
-            ElseIf akoVyberat = eAkoGenerovatZapozicky.EVZ_VS_TS Or akoVyberat = eAkoGenerovatZapozicky.EVZ_VS_TS_VS Then
+            ElseIf akoVyberat = eAkoGenerovatZapozicky.Organizacii Or akoVyberat = eAkoGenerovatZapozicky.OrganizaciiVyber Then
                 ' The checked organisation entries are matched against the order Oid in the query
                 ' below.
                 Dim jedenZoznam As List(Of Guid) = VratZafajknute(Me.BCheckedComboBoxEditOrganizacie, True)

@@ -15,9 +15,9 @@ Namespace EcoSun.Win.Fenrevel
         ''' quantity. Each card's movements are split into date segments, and rows with zero
         ''' quantity are removed at the end.
         ''' </summary>
-        Private Sub VyrobZoznamPredFa(PoleStavu As String, zoznam As List(Of ZoznamGroup))
+        Private Sub VyrobZoznamPredFa(PoleStavu As String, zoznamSkupin As List(Of ZoznamGroup))
             Dim PrevData As tKartaStavPripad.tGenerovanieZapozicky = Nothing
-            For Each poz In zoznam
+            For Each poz In zoznamSkupin
                 ' When the job is finished, the condition is false for every card, so the pair
                 ' yields no rows.
                 Dim xs = New XPQuery(Of tKartaStavPripad)(uow).
@@ -57,8 +57,8 @@ Namespace EcoSun.Win.Fenrevel
                             ' Reset for each card so segments never chain across cards.
                             PrevData = Nothing
                             Dim f = New XPQuery(Of tPolFS)(Me.uow).Where(Function(lqPohyb) lqPohyb.DokladFS.Zakazka.Oid = poz.ZakazkaQ.Oid And lqPohyb.DokladFS.DL = True And
-                                                                             (CType(lqPohyb.DokladFS.Tpoh, Integer) = tGenDoklad.tTypPohybu.V_Zapozicane Or
-                                                                                 CType(lqPohyb.DokladFS.Tpoh, Integer) = tGenDoklad.tTypPohybu.T_Zapozicane) And
+                                                                             (CType(lqPohyb.DokladFS.Tpoh, Integer) = eTpoh.VI Or
+                                                                                 CType(lqPohyb.DokladFS.Tpoh, Integer) = eTpoh.PI) And
                                                                                  lqPohyb.SkladKarta.Oid = KS.Karta.Oid And
                                                                                  lqPohyb.DokladFS.Datum.Date >= OdDatumu And lqPohyb.DokladFS.Datum.Date <= DoDatumu).OrderBy(Function(lqPohyb) lqPohyb.DokladFS.Datum)
                             ' These are movements from the first of OdDatumu's month up to the day
@@ -66,8 +66,8 @@ Namespace EcoSun.Win.Fenrevel
                             ' 1st to the 14th. The PoleStavu value is treated as the state at the
                             ' start of the month and is rolled forward by them.
                             Dim f1 = New XPQuery(Of tPolFS)(Me.uow).Where(Function(lqPohyb) lqPohyb.DokladFS.Zakazka.Oid = poz.ZakazkaQ.Oid And lqPohyb.DokladFS.DL = True And
-                                                                     (CType(lqPohyb.DokladFS.Tpoh, Integer) = tGenDoklad.tTypPohybu.V_Zapozicane Or
-                                                                         CType(lqPohyb.DokladFS.Tpoh, Integer) = tGenDoklad.tTypPohybu.T_Zapozicane) And
+                                                                     (CType(lqPohyb.DokladFS.Tpoh, Integer) = eTpoh.VI Or
+                                                                         CType(lqPohyb.DokladFS.Tpoh, Integer) = eTpoh.PI) And
                                                                          lqPohyb.SkladKarta.Oid = KS.Karta.Oid And
                                                                          lqPohyb.DokladFS.Datum.Date < OdDatumu And
                                                                          lqPohyb.DokladFS.Datum.Date >= New Date(OdDatumu.Year, OdDatumu.Month, 1)).OrderBy(Function(lqPohyb) lqPohyb.DokladFS.Datum)

@@ -206,9 +206,9 @@ Namespace EcoSun.Win.Fenrevel
             parOasis.odstranNePouzivaneCeny(BImageComboBoxEditCena, ADE.Nastavenia.GlobalOasis)
             BImageComboBoxEditCena.OdstranItem(eCenoveHladiny.Oasis_CenaShop)
             BImageComboBoxEditCena.OdstranItem(eCenoveHladiny.Cena)
-            BImageComboBoxEditCena.OdstranItem(eCenoveHladiny.Cenova_hladina_8)
+            BImageComboBoxEditCena.OdstranItem(eCenoveHladiny.Cena_8)
             BImageComboBoxEditCena.OdstranItem(eCenoveHladiny.Zakladna_bez_DPH_nepouziva_sa)
-            BImageComboBoxEditCena.OdstranItem(eCenoveHladiny.Nakupna)
+            BImageComboBoxEditCena.OdstranItem(eCenoveHladiny.Nákupná_cena)
         End Sub
 
     End Class
