@@ -47,6 +47,8 @@ Public Enum eTlacCezKlaves
     <System.ComponentModel.Browsable(False)> eTlacNovy = 28
     <System.ComponentModel.Browsable(False)> Klavesa = Klaves
     <System.ComponentModel.Browsable(False)> eTlacAlt = AltPlusKlaves
+    ' s18e: the print mode 002's ImportIneTxtKrosOmega prints its imported invoices with
+    <System.ComponentModel.Browsable(False)> KROSOmega = 1850
 End Enum
 
 Public Enum eRezimPaneluStromKat

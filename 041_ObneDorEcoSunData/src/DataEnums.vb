@@ -483,6 +483,8 @@ Public Enum eCharakterCeny
     <System.ComponentModel.Browsable(False)> PercentoNajODoplnku = 47
     <System.ComponentModel.Browsable(False)> PodklProduktuNemaNastCenyAj = 48
     <System.ComponentModel.Browsable(False)> ZakonCeny = 49
+    ' s18e: the price character 002's ImportIneCsvOBRAREL computes an item's gross price with
+    <System.ComponentModel.Browsable(False)> Sadzba_pre_model_1 = 1850
 End Enum
 
 #End Region

@@ -253,6 +253,9 @@ Public Enum eFormaUhrady
     <Browsable(False)> <Description("Šekom")> Šekov = 172
     ' s17g002pd: the other version's payment form 002's TlacakNevysporiadanychUhrad follows from a proforma's payment
     <System.ComponentModel.Browsable(False)> PDP = 173
+    ' s18e: payment forms 002's ImportIneCsvOBRAREL sets (bank transfer; the proforma code IP)
+    <System.ComponentModel.Browsable(False)> Prevod = PP
+    <System.ComponentModel.Browsable(False)> Iktura_Proforma = 1850
 End Enum
 Public Enum eFormaUhradyOrg
     ''' <summary>

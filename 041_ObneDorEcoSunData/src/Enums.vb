@@ -454,6 +454,14 @@ Public Enum EnumPravnySubjekt
     <System.ComponentModel.Browsable(False)> FyzOsoba = Fyzický
     <System.ComponentModel.Browsable(False)> Fyzická_osoba = Fyzický
     <System.ComponentModel.Browsable(False)> FyzickaOsoba = Fyzický
+    ' s18e: legal forms 002's imports from other systems (ImportIneMoney, ImportInePohoda, ImportIneTxtKrosOmega) set; the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> PravnickaOsoba = Právnický
+    <System.ComponentModel.Browsable(False)> PO = Právnický
+    <System.ComponentModel.Browsable(False)> Fyzicka_osoba = Fyzický
+    <System.ComponentModel.Browsable(False)> Nezadany = Nezaradený
+    <System.ComponentModel.Browsable(False)> NezadanyPravnySubjekt = Nezaradený
+    <System.ComponentModel.Browsable(False)> Subnikatel = 1850
+    <System.ComponentModel.Browsable(False)> pravnicka_osobaVejneho_prava = 1851
 End Enum
 
 Public Enum EnumTestovanieSpecifikaciaDodavatela
@@ -620,6 +628,10 @@ Public Enum EnumTypPartnera
     <System.ComponentModel.Browsable(False)> Suseda = 120
     ' Names another version of the program uses (014 r5f callers).
     BytovyDom = 101
+    ' s18e: partner types 002's ImportInePohoda (type 2, as its note says) and ImportIneTxtKrosOmega set
+    <System.ComponentModel.Browsable(False)> partner = Spolu
+    <System.ComponentModel.Browsable(False)> Obe = Spolu
+    <System.ComponentModel.Browsable(False)> Obchodny = 1850
 End Enum
 
 Public Enum EnumTypViazaciehoProstriedku

@@ -1274,6 +1274,12 @@ Public Enum eTypKarty
     <System.ComponentModel.Browsable(False)> ZasobaEvidovana = 177
     ' s17g002z: the other data version's food-product card kind (002 TlacakKarta's BRILETOR reports print only these unless Stepanow is set)
     <System.ComponentModel.Browsable(False)> VyrobokPotravinaPohladavka = 178
+    ' s18e: card kinds 002's imports from other systems (ImportIneEdi*, ImportInePelvino, ImportIneTxtKrosOmega) give a new stock card; the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Skladova = Skladovy
+    <System.ComponentModel.Browsable(False)> nezaradena = Undefined
+    <System.ComponentModel.Browsable(False)> Karta = 1850
+    <System.ComponentModel.Browsable(False)> TypSklad = 1851
+    <System.ComponentModel.Browsable(False)> Predany = 1852
 End Enum
 
 Public Enum eTypMJ

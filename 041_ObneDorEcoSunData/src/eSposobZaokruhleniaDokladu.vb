@@ -15,4 +15,8 @@ Public Enum eSposobZaokruhleniaDokladu
 	ZaokrúhliťNaCelé
 	<Description("Nezaokrúhľovať")>
 	Nezaokrúhľovať = -1
+    ' s18e: 002's ImportInePohoda: Pohoda's rounding to 5 cents (math5cent)
+    <System.ComponentModel.Browsable(False)> Na5Centov = ZaokrúhliťNa5
+    <System.ComponentModel.Browsable(False)> RoundedSummaryto0_05 = ZaokrúhliťNa5
+    <System.ComponentModel.Browsable(False)> matematickyNa5 = ZaokrúhliťNa5
 End Enum

@@ -63,4 +63,6 @@ Public Enum eZdrojOBJD
     <System.ComponentModel.Browsable(False)> ImportCSVP_40 = 181
     ' s14g002k: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> PredchOdober = 187
+    ' s18e: the source 002's ImportIneCsvOBRAREL marks its imported orders with
+    <System.ComponentModel.Browsable(False)> XMLShop = 1850
 End Enum

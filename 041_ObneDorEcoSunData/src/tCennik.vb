@@ -364,6 +364,8 @@ Public Class tCennik
         <System.ComponentModel.Browsable(False)> Predaj = 31
         <System.ComponentModel.Browsable(False)> Nabor = 32
         <System.ComponentModel.Browsable(False)> skladove = 33
+        ' s18e: the sale list 002's ImportIneEdiObjednavkyDosle* price their items from
+        <System.ComponentModel.Browsable(False)> Predajny = Predaj
     End Enum
 
     ''' <summary>

@@ -31,6 +31,8 @@ Partial Public Class tDokladOPF
         <Browsable(False)> <Description("Zmena položiek")> ZmenaPoloziek = 31
         ' s17g002pd: the other version's state 002's TlacakODPFV gives the source order after printing its copy
         <Browsable(False)> <Description("Kópia vytlačená")> KopiaVytlacena = 32
+        ' s18e: the state 002's ImportIneCsvOBRAREL gives an order entered straight into the warehouse
+        <System.ComponentModel.Browsable(False)> Zadana = 1850
     End Enum
 
     ''' <summary>

@@ -404,17 +404,17 @@ Public Class ImportIneEdiObjednavkyDosle
         ' the enum's default value.
         Select Case BEnumGridLookUpEditCenyEDI.Text
             Case "Cena_1"
-                cenovaHladina = eCenoveHladiny.CenaBezDph1
+                cenovaHladina = eCenoveHladiny.Cena_1
             Case "Cena_2"
-                cenovaHladina = eCenoveHladiny.CenaBezDph2
+                cenovaHladina = eCenoveHladiny.Cena_2
             Case "Cena_3"
-                cenovaHladina = eCenoveHladiny.CenaBezDph3
+                cenovaHladina = eCenoveHladiny.Cena_3
             Case "Cena_4"
-                cenovaHladina = eCenoveHladiny.CenaBezDph4
+                cenovaHladina = eCenoveHladiny.Cena_4
             Case "Cena_5"
-                cenovaHladina = eCenoveHladiny.CenaBezDph5
+                cenovaHladina = eCenoveHladiny.Cena_5
             Case "Cena_6"
-                cenovaHladina = eCenoveHladiny.CenaBezDph6
+                cenovaHladina = eCenoveHladiny.Cena_6
         End Select
         vysledok.CenyNaKarte = CenaNaKarte
         vysledok.CenyNaKarte.CenovaHladina = cenovaHladina
@@ -530,48 +530,48 @@ Public Class ImportIneEdiObjednavkyDosle
                     ' For a warehouse marked Neviazany the card's own prices are used; otherwise
                     ' the catalog's prices are used.
                     If karta.Sklad.Neviazany Then
-                        poradi.CenaBezDph = karta.CenaBezDph1Neviazana
-                        poradi.CenaDph = karta.CenaDph1Neviazana
+                        poradi.CenaBezDph = karta.CenaBezDph1
+                        poradi.CenaDph = karta.CenaDph1
                     Else
                         poradi.CenaBezDph = karta.Katalog.CenaBezDph1
                         poradi.CenaDph = karta.Katalog.CenaDph1
                     End If
                 Case "Cena_2"
                     If karta.Sklad.Neviazany Then
-                        poradi.CenaBezDph = karta.CenaBezDph2Neviazana
-                        poradi.CenaDph = karta.CenaDph2Neviazana
+                        poradi.CenaBezDph = karta.CenaBezDph2
+                        poradi.CenaDph = karta.CenaDph2
                     Else
                         poradi.CenaBezDph = karta.Katalog.CenaBezDph2
                         poradi.CenaDph = karta.Katalog.CenaDph2
                     End If
                 Case "Cena_3"
                     If karta.Sklad.Neviazany Then
-                        poradi.CenaBezDph = karta.CenaBezDph3Neviazana
-                        poradi.CenaDph = karta.CenaDph3Neviazana
+                        poradi.CenaBezDph = karta.CenaBezDph3
+                        poradi.CenaDph = karta.CenaDph3
                     Else
                         poradi.CenaBezDph = karta.Katalog.CenaBezDph3
                         poradi.CenaDph = karta.Katalog.CenaDph3
                     End If
                 Case "Cena_4"
                     If karta.Sklad.Neviazany Then
-                        poradi.CenaBezDph = karta.CenaBezDph4Neviazana
-                        poradi.CenaDph = karta.CenaDph4Neviazana
+                        poradi.CenaBezDph = karta.CenaBezDph4
+                        poradi.CenaDph = karta.CenaDph4
                     Else
                         poradi.CenaBezDph = karta.Katalog.CenaBezDph4
                         poradi.CenaDph = karta.Katalog.CenaDph4
                     End If
                 Case "Cena_5"
                     If karta.Sklad.Neviazany Then
-                        poradi.CenaBezDph = karta.CenaBezDph5Neviazana
-                        poradi.CenaDph = karta.CenaDph5Neviazana
+                        poradi.CenaBezDph = karta.CenaBezDph5
+                        poradi.CenaDph = karta.CenaDph5
                     Else
                         poradi.CenaBezDph = karta.Katalog.CenaBezDph5
                         poradi.CenaDph = karta.Katalog.CenaDph5
                     End If
                 Case "Cena_6"
                     If karta.Sklad.Neviazany Then
-                        poradi.CenaBezDph = karta.CenaBezDph6Neviazana
-                        poradi.CenaDph = karta.CenaDph6Neviazana
+                        poradi.CenaBezDph = karta.CenaBezDph6
+                        poradi.CenaDph = karta.CenaDph6
                     Else
                         poradi.CenaBezDph = karta.Katalog.CenaBezDph6
                         poradi.CenaDph = karta.Katalog.CenaDph6

@@ -366,11 +366,11 @@ Public Class ImportIneFlox
         lsklad = lUnit.FindObject(Of tSklad)(CriteriaOperator.Parse($"{NameOf(tSklad.Cislo)}= ? ", "00"))
 
         'načítam kartu
-        lkarta = lUnit.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Cislo)} = ? And ({NameOf(tKartaSklad.Sklad)}.{NameOf(tSklad.Cislo)} = ?)", lSkladId, lsklad.Cislo))
+        lkarta = lUnit.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Cislo)} = ? And ({NameOf(tKartaSkladova.Sklad)}.{NameOf(tSklad.Cislo)} = ?)", lSkladId, lsklad.Cislo))
         If lkarta Is Nothing Then
             'Nemám vyriešenú kartu -> len tu natvrdo .
 
-            lkarta = lUnit.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Cislo)} = ? And ({NameOf(tKartaSklad.Sklad)}.{NameOf(tSklad.Cislo)} = ?)", ".", lsklad.Cislo))
+            lkarta = lUnit.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Cislo)} = ? And ({NameOf(tKartaSkladova.Sklad)}.{NameOf(tSklad.Cislo)} = ?)", ".", lsklad.Cislo))
 
             lPol.SkladKarta = lkarta
         Else

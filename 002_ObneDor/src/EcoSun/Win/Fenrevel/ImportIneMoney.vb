@@ -757,11 +757,11 @@ Public Class ImportIneMoney
         ' When no card is picked in the dialog, a fallback card is searched by the fixed catalogue
         ' and store numbers above. If that also fails, Katalog stays Nothing and the next check
         ' throws.
-        Dim ELKarta As tKarta = muow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{tKartaBase.FN_Cislo} = ? And ({NameOf(tKarta.Sklad)}.{tSklad.FN_Cislo} = ?)", cisloKartyZKatalogu, cisloSkladu))
-        Dim karta As tKarta = muow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{XPObjectBase.FN_Oid} = ?", Me.BLookUpEditKarta.EditValue))
+        Dim ELKarta As tKarta = muow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{tKatalog.FN_Cislo} = ? And ({NameOf(tKarta.Sklad)}.{tSklad.FN_Cislo} = ?)", cisloKartyZKatalogu, cisloSkladu))
+        Dim karta As tKarta = muow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{TableBaseSun.FN_Oid} = ?", Me.BLookUpEditKarta.EditValue))
 
-        Dim ELKartaOprava As tKarta = muow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{tKartaBase.FN_Cislo} = ? And ({NameOf(tKarta.Sklad)}.{tSklad.FN_Cislo} = ?)", cisloKartyZKatalogu, cisloSkladu))
-        Dim kartaOprava As tKarta = muow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{XPObjectBase.FN_Oid} = ?", Me.BLookUpEditKartaZ.EditValue))
+        Dim ELKartaOprava As tKarta = muow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{tKatalog.FN_Cislo} = ? And ({NameOf(tKarta.Sklad)}.{tSklad.FN_Cislo} = ?)", cisloKartyZKatalogu, cisloSkladu))
+        Dim kartaOprava As tKarta = muow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{TableBaseSun.FN_Oid} = ?", Me.BLookUpEditKartaZ.EditValue))
 
         ' The card is chosen by comparing the line name with this exact text, including the
         ' trailing space. Under Option Compare Text the comparison ignores case. Any other name,
@@ -899,14 +899,14 @@ Public Class ImportIneMoney
     Private Sub ImportIneMoney_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         luow = New UnitOfWorkEcoSun(AplikaciaData)
 
-        ObneDor.Fw.Win.SpolFun.BindXpoLookup(Me.BLookUpEditTypDokladu, NameOf(tDokladTyp.Kod), New XPCollectionSun(luow, GetType(EcoSun.Data.tDokladTyp), CriteriaOperator.Parse("TypPohybu.Kod = 200")), XPObjectBase.FN_Oid, New String() {NameOf(tDokladTyp.Kod), NameOf(tDokladTyp.Nazov)})
-        ObneDor.Fw.Win.SpolFun.BindXpoLookup(Me.BLookUpEditTypDokladu1, NameOf(tDokladTyp.Kod), New XPCollectionSun(luow, GetType(EcoSun.Data.tDokladTyp), CriteriaOperator.Parse("TypPohybu.Kod = 215")), XPObjectBase.FN_Oid, New String() {NameOf(tDokladTyp.Kod), NameOf(tDokladTyp.Nazov)})
-        ObneDor.Fw.Win.SpolFun.BindXpoLookup(Me.BLookUpEditTypDokladu2, NameOf(tDokladTyp.Kod), New XPCollectionSun(luow, GetType(EcoSun.Data.tDokladTyp), CriteriaOperator.Parse("TypPohybu.Kod = 218")), XPObjectBase.FN_Oid, New String() {NameOf(tDokladTyp.Kod), NameOf(tDokladTyp.Nazov)})
-        ObneDor.Fw.Win.SpolFun.BindXpoLookup(Me.BLookUpEditTypDokladu3, NameOf(tDokladTyp.Kod), New XPCollectionSun(luow, GetType(EcoSun.Data.tDokladTyp), CriteriaOperator.Parse("TypPohybu.Kod = 219")), XPObjectBase.FN_Oid, New String() {NameOf(tDokladTyp.Kod), NameOf(tDokladTyp.Nazov)})
+        ObneDor.Fw.Win.SpolFun.BindXpoLookup(Me.BLookUpEditTypDokladu, NameOf(tDokladTyp.Kod), New XPCollectionSun(luow, GetType(EcoSun.Data.tDokladTyp), CriteriaOperator.Parse("TypPohybu.Kod = 200")), TableBaseSun.FN_Oid, New String() {NameOf(tDokladTyp.Kod), NameOf(tDokladTyp.Nazov)})
+        ObneDor.Fw.Win.SpolFun.BindXpoLookup(Me.BLookUpEditTypDokladu1, NameOf(tDokladTyp.Kod), New XPCollectionSun(luow, GetType(EcoSun.Data.tDokladTyp), CriteriaOperator.Parse("TypPohybu.Kod = 215")), TableBaseSun.FN_Oid, New String() {NameOf(tDokladTyp.Kod), NameOf(tDokladTyp.Nazov)})
+        ObneDor.Fw.Win.SpolFun.BindXpoLookup(Me.BLookUpEditTypDokladu2, NameOf(tDokladTyp.Kod), New XPCollectionSun(luow, GetType(EcoSun.Data.tDokladTyp), CriteriaOperator.Parse("TypPohybu.Kod = 218")), TableBaseSun.FN_Oid, New String() {NameOf(tDokladTyp.Kod), NameOf(tDokladTyp.Nazov)})
+        ObneDor.Fw.Win.SpolFun.BindXpoLookup(Me.BLookUpEditTypDokladu3, NameOf(tDokladTyp.Kod), New XPCollectionSun(luow, GetType(EcoSun.Data.tDokladTyp), CriteriaOperator.Parse("TypPohybu.Kod = 219")), TableBaseSun.FN_Oid, New String() {NameOf(tDokladTyp.Kod), NameOf(tDokladTyp.Nazov)})
 
         Dim xpsKarta As New XPServerCollectionSourceSun(luow, GetType(tKarta))
-        ObneDor.Fw.Win.SpolFun.BindSearchLookUpEdit(Me.BLookUpEditKarta, NameOf(tKarta.Katalog) & "." & NameOf(tKarta.Katalog.Cislo), xpsKarta, NameOf(tKarta.Oid), New String() {NameOf(tKarta.Sklad) & "." & NameOf(tKarta.Sklad.Cislo), NameOf(tKarta.Katalog) & "." & NameOf(tKarta.Katalog.Cislo), NameOf(tKarta.Katalog) & "." & NameOf(tKarta.Katalog.Nazov)}, Nothing, 0, "")
-        ObneDor.Fw.Win.SpolFun.BindSearchLookUpEdit(Me.BLookUpEditKartaZ, NameOf(tKarta.Katalog) & "." & NameOf(tKarta.Katalog.Cislo), xpsKarta, NameOf(tKarta.Oid), New String() {NameOf(tKarta.Sklad) & "." & NameOf(tKarta.Sklad.Cislo), NameOf(tKarta.Katalog) & "." & NameOf(tKarta.Katalog.Cislo), NameOf(tKarta.Katalog) & "." & NameOf(tKarta.Katalog.Nazov)}, Nothing, 0, "")
+        ObneDor.Fw.Win.SpolFun.BindSearchLookUpEdit(Me.BLookUpEditKarta, NameOf(tKarta.Katalog) & "." & NameOf(tKatalog.Cislo), xpsKarta, NameOf(tKarta.Oid), New String() {NameOf(tKarta.Sklad) & "." & NameOf(tSklad.Cislo), NameOf(tKarta.Katalog) & "." & NameOf(tKatalog.Cislo), NameOf(tKarta.Katalog) & "." & NameOf(tKatalog.Nazov)}, Nothing, 0, "")
+        ObneDor.Fw.Win.SpolFun.BindSearchLookUpEdit(Me.BLookUpEditKartaZ, NameOf(tKarta.Katalog) & "." & NameOf(tKatalog.Cislo), xpsKarta, NameOf(tKarta.Oid), New String() {NameOf(tKarta.Sklad) & "." & NameOf(tSklad.Cislo), NameOf(tKarta.Katalog) & "." & NameOf(tKatalog.Cislo), NameOf(tKarta.Katalog) & "." & NameOf(tKatalog.Nazov)}, Nothing, 0, "")
 
         HodnotyNacitajVsetky()
         Me.BCalcEditDph5.SetFormatInteger()

@@ -25,7 +25,7 @@ Partial Public Class ImportInePohoda
         ' These card lookups run once per call and are reused for every item. The card picked in
         ' the import window takes precedence over lKartaCislo.
         Dim lsklad_karta As tSklad = luow.FindObject(Of tSklad)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?", NameOf(tSklad.Cislo)), lHospod))
-        Dim lKartaCislo As tKarta = luow.FindObject(Of tKarta)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}.{1} = ? And ({2}.{3} = ?)", NameOf(tKarta.Katalog), NameOf(tKartaFenrevel.Katalog.Cislo), NameOf(tKarta.Sklad), NameOf(tSklad.Cislo)), lsklad, lHospod))
+        Dim lKartaCislo As tKarta = luow.FindObject(Of tKarta)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0}.{1} = ? And ({2}.{3} = ?)", NameOf(tKarta.Katalog), NameOf(tKatalog.Cislo), NameOf(tKarta.Sklad), NameOf(tSklad.Cislo)), lsklad, lHospod))
         Dim lKartaZvolena As tKarta = luow.FindObject(Of tKarta)(DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ?", NameOf(tKarta.Oid)), BLookUpEditKarta.EditValue))
 
         ' The loop bound comes from the actual child count. An empty polozky adds no lines.
