@@ -76,6 +76,8 @@ Public Enum eTypStav
     <System.ComponentModel.Browsable(False)> SpustenaFunkcia = MaVlastne
     <System.ComponentModel.Browsable(False)> Report = MaVlastne
     <System.ComponentModel.Browsable(False)> Doklad = MaVlastne
+    ' s18g: the same test in 002's TlacakCennik (the price-list print row that takes own layouts)
+    <System.ComponentModel.Browsable(False)> UpravaZaznamu = MaVlastne
     ' s17g002pd: the same forms' names of a row that takes none (tested with <>: a plain row, Nic)
     <System.ComponentModel.Browsable(False)> Rozna = Nic
     <System.ComponentModel.Browsable(False)> unchecked = Nic

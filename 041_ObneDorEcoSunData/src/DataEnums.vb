@@ -424,6 +424,15 @@ Public Enum eAkaCenaTyp
     <Description("Kalkulačná")> <DescriptionEN("Calculated price")> Kalkulačná = 30
     ' s16g002t: the other version's "entered" price kind 002's Vyroba prices a production receipt with (order value / quantity)
     <Browsable(False)> Zadana = 50
+    ' s18g: the other version's spelling of the price levels (002 EditSklad removes unused levels from its issue-price combo)
+    <Browsable(False)> Cena1 = Cena_1
+    <Browsable(False)> Cena2 = Cena_2
+    <Browsable(False)> Cena3 = Cena_3
+    <Browsable(False)> Cena4 = Cena_4
+    <Browsable(False)> Cena5 = Cena_5
+    <Browsable(False)> Cena6 = Cena_6
+    <Browsable(False)> Cena7 = Cena_7
+    <Browsable(False)> Cena8 = Cena_8
 End Enum
 
 ''' <summary>
@@ -483,6 +492,9 @@ Public Enum eCharakterCeny
     <System.ComponentModel.Browsable(False)> PercentoNajODoplnku = 47
     <System.ComponentModel.Browsable(False)> PodklProduktuNemaNastCenyAj = 48
     <System.ComponentModel.Browsable(False)> ZakonCeny = 49
+    ' s18g: the other version's names 002's price-level windows test (EditSklad: a level not used as a price; EditKartaSkupina: a level computed automatically)
+    <System.ComponentModel.Browsable(False)> NepouzivatZaCenu = Nepoužívať
+    <System.ComponentModel.Browsable(False)> Automatika = 50
 End Enum
 
 #End Region

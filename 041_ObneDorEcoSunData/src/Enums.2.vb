@@ -30,6 +30,10 @@ Public Enum eJUPV
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> PV = 10
     <System.ComponentModel.Browsable(False)> VP = 11
+    ' s18g: the other version's names of the directions 002's stock and card-group windows filter money-journal movements by
+    <System.ComponentModel.Browsable(False)> PrijemPenazPriVydajiTovarov = Príjem
+    <System.ComponentModel.Browsable(False)> VydajPenazPriNakupeTovarov = Výdaj
+    <System.ComponentModel.Browsable(False)> PD = 12
 End Enum
 ''' <summary> 1. časť agendy účtovníctva - jednoduché účtovníctvo Pokladňa, Banka, Priebežná položka Ostatné (vrátane miezd), Sociálny fond </summary>
 Public Enum eJUagenda

@@ -1078,6 +1078,9 @@ Public Enum eTypZlavy
     TovarovaSkupina = 0
     <System.ComponentModel.Description("Katalóg")>
     Katalog = 1
+    ' s18g: the other version's names 002's EditTovarOdberatelZlava tests (no kind chosen; the goods-group discount, whose group field it shows)
+    <System.ComponentModel.Browsable(False)> UNDEFINED = -1
+    <System.ComponentModel.Browsable(False)> ODBERATEL = TovarovaSkupina
 End Enum
 ''' <summary>
 ''' Listing order is not value order, since 80 is listed second. The gaps leave free values, for
@@ -1274,6 +1277,14 @@ Public Enum eTypKarty
     <System.ComponentModel.Browsable(False)> ZasobaEvidovana = 177
     ' s17g002z: the other data version's food-product card kind (002 TlacakKarta's BRILETOR reports print only these unless Stepanow is set)
     <System.ComponentModel.Browsable(False)> VyrobokPotravinaPohladavka = 178
+    ' s18g: the other version's card kinds 002's EditSklad (default card kind) and EditPredkontaciaOasis (posting templates) name
+    <System.ComponentModel.Browsable(False)> Material = Materiál
+    <System.ComponentModel.Browsable(False)> Materialova_karta_odpadu = 186
+    <System.ComponentModel.Browsable(False)> Material_karta_remanentu = 187
+    <System.ComponentModel.Browsable(False)> Všetky = 188
+    <System.ComponentModel.Browsable(False)> Nestandartizovany = 189
+    <System.ComponentModel.Browsable(False)> KartaNeskladovaPolozka = Neskladová
+    <System.ComponentModel.Browsable(False)> Komisionar = Komis
 End Enum
 
 Public Enum eTypMJ
@@ -1478,4 +1489,17 @@ Public Enum eTpoh
     <System.ComponentModel.Browsable(False)> Prevodky = 1204
     <System.ComponentModel.Browsable(False)> Prijemky = 1205
     <System.ComponentModel.Browsable(False)> Vydajky = 1206
+    ' s18g: the other version's movement kinds: 002's EditPredkontaciaOasis (posting templates: issued/received invoice, issue, retail; the stock document kinds it lists),
+    ' GridZalohovaneJednorazoveObaly (direct and customer invoices), TlacakNepohyblivaZasoba (a received receipt, PE)
+    <System.ComponentModel.Browsable(False)> FV = 960
+    <System.ComponentModel.Browsable(False)> PF = 961
+    <System.ComponentModel.Browsable(False)> VY = 962
+    <System.ComponentModel.Browsable(False)> MO = 963
+    <System.ComponentModel.Browsable(False)> vsSkladoveZalohova = 964
+    <System.ComponentModel.Browsable(False)> vsSkladoveFaktura = 965
+    <System.ComponentModel.Browsable(False)> Nakup = 966
+    <System.ComponentModel.Browsable(False)> Odpis = 967
+    <System.ComponentModel.Browsable(False)> PriameFaktury = 968
+    <System.ComponentModel.Browsable(False)> OdberatelskeFaktury = 969
+    <System.ComponentModel.Browsable(False)> pohybDoslyPrijem = PE
 End Enum

@@ -16,6 +16,8 @@ Public Enum ePredkontHlavPol
 	Všetky = -1
 	Hlavička = 100
 	Položka = 200
+	' s18g: the other version's level for both header and item (002 EditPredkontaciaOasis lists the header templates and these)
+	<System.ComponentModel.Browsable(False)> Obojak = 300
 End Enum
 
 Public Enum eModulPredkontPu

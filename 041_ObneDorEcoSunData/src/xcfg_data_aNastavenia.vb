@@ -90,6 +90,12 @@ Public Class tPredkontMix
   Public Enum eTypZaznamu
     Symbol
     Main
+    ' s18g: the other version's names 002's EditPredkontaciaOasis gives its mixed lookup rows: a real account (Main), a symbolic
+    ' account definition (Symbol), a document-type row
+    <System.ComponentModel.Browsable(False)> Ucet = Main
+    <System.ComponentModel.Browsable(False)> UcetDef = Symbol
+    <System.ComponentModel.Browsable(False)> UcetSymbol = Symbol
+    <System.ComponentModel.Browsable(False)> TypPohybu = 2
   End Enum
 
   <Indexed>

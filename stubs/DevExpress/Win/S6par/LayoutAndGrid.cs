@@ -50,8 +50,8 @@ namespace DevExpress.Utils
     public partial class AppearanceOptions { public bool UseImageAlign { get; set; } }
     public partial class LayoutUpgradeEventArgs
     {
-        /// <summary>Items the upgrade hid; the stand-in's layouts hide none on their own.</summary>
-        public List<XtraLayout.BaseLayoutItem> NewHiddenItems { get; } = new List<XtraLayout.BaseLayoutItem>();
+        /// <summary>Items the upgrade hid (an array, as the suite gives it); the stand-in's layouts hide none on their own.</summary>
+        public XtraLayout.BaseLayoutItem[] NewHiddenItems { get; set; } = new XtraLayout.BaseLayoutItem[0];
     }
 }
 

@@ -25,7 +25,7 @@ Public Class EditKartaKategoria2
 
     Private Sub InitControls()
         ' NameOf keeps the bound property name checked at compile time.
-        BindXpoTextEdit(BTextEditNazov, NameOf(ObneDor.EcoSun.Data.Fenrevel.KartaKategoria2.Nazov))
+        BindXpoTextEdit(BTextEditNazov, NameOf(ObneDor.EcoSun.Data.tKategoriaKarty2.Nazov))
     End Sub
 
     ''' <summary>

@@ -15,14 +15,14 @@ Public Class EditMJ
         InitProperties()
     End Sub
     Private Sub InitProperties()
-        BindXpoTextEdit(BTextEditCislo, NameOf(Data.Fenrevel.UnmMe.Kod))
-        BindXpoTextEdit(Peppol, NameOf(Data.Fenrevel.UnmMe.PepppolKod))
-        BindXpoTextEdit(BTextEditCislo2, NameOf(Data.Fenrevel.UnmMe.KodJazyk2))
-        BindXpoTextEdit(BTextEditCislo3, NameOf(Data.Fenrevel.UnmMe.KodJazyk3))
-        BindXpoTextEdit(BTextEditCislo4, NameOf(Data.Fenrevel.UnmMe.KodJazyk4))
-        BindXpoTextEdit(BTextEditNazov, NameOf(Data.Fenrevel.UnmMe.Nazov))
-        BindXpoTextEdit(BCalcEditKoefPreStitky, NameOf(Data.Fenrevel.UnmMe.KoeficientPreTlacStitkov))
-        BindXpoCheckEdit(BCheckEditNedelitelna, NameOf(Data.Fenrevel.UnmMe.Nedelitelna))
+        BindXpoTextEdit(BTextEditCislo, NameOf(Data.tMJ.Kod))
+        BindXpoTextEdit(Peppol, NameOf(Data.tMJ.PepppolKod))
+        BindXpoTextEdit(BTextEditCislo2, NameOf(Data.tMJ.KodJazyk2))
+        BindXpoTextEdit(BTextEditCislo3, NameOf(Data.tMJ.KodJazyk3))
+        BindXpoTextEdit(BTextEditCislo4, NameOf(Data.tMJ.KodJazyk4))
+        BindXpoTextEdit(BTextEditNazov, NameOf(Data.tMJ.Nazov))
+        BindXpoTextEdit(BCalcEditKoefPreStitky, NameOf(Data.tMJ.KoeficientPreTlacStitkov))
+        BindXpoCheckEdit(BCheckEditNedelitelna, NameOf(Data.tMJ.Nedelitelna))
         InitPanels()
 
     End Sub

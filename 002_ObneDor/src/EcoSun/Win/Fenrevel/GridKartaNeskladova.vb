@@ -59,7 +59,7 @@ Public Class GridKartaNeskladova
     Private Sub NastartujKategorie()
         If DirectCast(Me.AplikaciaData, AplikaciaDataEcosun).Nastavenia.Global.PouzivatKategorieStromKatalog Then
             UPanelGridKarta.ObjektKategorieHelper = New ObjektKategorie(UPanelGridKarta, Me, LayoutControlItem1, (Me.BLayoutControl1), "")
-            UPanelGridKarta.ObjektKategorieHelper.NajdiKategoriaStrom()
+            CType(UPanelGridKarta.ObjektKategorieHelper, ObjektKategorie).NajdiKategoriaStrom()
 
         End If
     End Sub

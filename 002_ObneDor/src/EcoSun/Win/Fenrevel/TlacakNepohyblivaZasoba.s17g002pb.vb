@@ -2,19 +2,11 @@ Imports DevExpress.Xpo
 Imports ObneDor.EcoSun.Data
 Imports ObneDor.Fw.Data
 
-' s17g002pb: the date check and the data of the non-moving stock report (TlacakNepohyblivaZasoba.2/.3), built from the
+' s17g002pb: the data of the non-moving stock report (TlacakNepohyblivaZasoba.2/.3; its date check is .4's DajZoznamPorusenychPravidiel), built from the
 ' class's own pieces: DajNZPolozky (the period's delivery-note movements per card and kind), GetKartyStav (the card's
 ' stock in a month), TempPohybPolozkyFn / PohybovaKartaPohybFn (the report row with / without movements).
 Namespace EcoSun.Win.Fenrevel
 Partial Public Class TlacakNepohyblivaZasoba
-
-    ''' <summary>Nothing when the chosen period is valid; else the broken rules, one a line.</summary>
-    Private Function DajZoznamPorusenychPravidiel(datumOd As Date, datumDo As Date) As String
-        Dim pravidla As New List(Of String)
-        If datumOd > datumDo Then pravidla.Add($"Dátum od ({datumOd:dd.MM.yyyy}) je neskôr ako dátum do ({datumDo:dd.MM.yyyy}).")
-        If pravidla.Count = 0 Then Return Nothing
-        Return String.Join(Environment.NewLine, pravidla)
-    End Function
 
     ''' <summary>
     ''' Cards of the chosen warehouses, groups and main suppliers (an empty choice: all) whose movement of the ticked kinds

@@ -139,10 +139,10 @@ Namespace EcoSun.Win.Fenrevel
 
             For Each kim As tTlacakNepohyblivaZasoba In istory
                 ' A card with no state row adds its movements to the default value of Stav.
-                kim.PocStavVMJ = stavyZaDanyRok.Where(Function(k) k.OidKarty = kim.OidKarty).Select(Function(k) k.Stav).FirstOrDefault +
+                kim.PocStavVMJ = stavyZaDanyRok.Where(Function(k) k.Oid = kim.OidKarty).Select(Function(k) k.Stav).FirstOrDefault +
                             VratMesacnePohybykDatumu(kim.OidKarty, pocDatum, If(viacrocneData, uowSeparate, Uow))
 
-                kim.KonStavVMJ = stavyZaKonRok.Where(Function(k) k.OidKarty = kim.OidKarty).Select(Function(k) k.Stav).FirstOrDefault +
+                kim.KonStavVMJ = stavyZaKonRok.Where(Function(k) k.Oid = kim.OidKarty).Select(Function(k) k.Stav).FirstOrDefault +
                             VratMesacnePohybykDatumu(kim.OidKarty, konDatum, If(viacrocneData, uowSeparate, Uow))
             Next
 
