@@ -33,6 +33,10 @@ Public Class tBjScanSumarnyView
         Data = 0
         SumarStroj = 1
         SumarCelkom = 2
+        ' s18b: row kinds the department overviews (002 BjPrehladOddelenie, BjPrehladOddelenieKrabice) colour
+        ParetoOmitnute = 3
+        Objednavka = 4
+        Model = 5
     End Enum
 
     Private _Mch As String

@@ -196,6 +196,9 @@ Partial Public MustInherit Class tDoklad
         ' s13g002f: names of the other data version the document windows (002, issue 23) use
         <System.ComponentModel.Browsable(False)> ak_NE = 90
         <System.ComponentModel.Browsable(False)> ZmenenyStav = 91
+        ' s18b: states the Pelvino windows (002 uPanelGridPelvinoPE, GridPelvinoVE) set and list
+        <ComponentModel.Description("Sken skontrolovaný")> StiahnutyScanSkontrolovany = 100
+        <ComponentModel.Description("Uzavretý")> Uzavrety = 101
     End Enum
 
     Public Enum eAkyCiselnyRad As Integer

@@ -40,7 +40,7 @@ Public Class BjSkenovanie
     End Sub
     Private Sub SkenerInicializacia()
         LLK = New LowLevelKeyboard(Me.Handle)
-        LLK.EventKlavesZariadeniePridat(Pracovisko.ScannerID, LowLevelKeyboard.eTypZariadenia.BarCode)
+        LLK.EventKlavesZariadeniePridat(Pracovisko.ScannerID, LowLevelKeyboard.eTypZariadenia.Skener)
         LLK.AktivneOknoNastavit(Me)
     End Sub
     ''' <summary>
@@ -70,7 +70,7 @@ Public Class BjSkenovanie
         '==== Vyhľadanie výrobku v aktuálnom pracovnom dni
         Karty = VratPlanovaneKarty(tBjScan.AktualnyPracovnyDen, Cmat)
         '==== Vyhľadanie výrobku vo včerajšom pracovnom dni v prípade nočnej zmeny
-        If Karty.Count = 0 AndAlso ADE.AktualnaSmenaGlobal = eTypZmeny.Noc Then
+        If Karty.Count = 0 AndAlso ADE.AktualnaSmenaGlobal = eTypZmeny.Nočná Then
             Karty = VratPlanovaneKarty(tBjScan.VcerajsiPracovnyDen, Cmat)
         End If
         If Karty.Count = 0 Then
@@ -148,7 +148,7 @@ AndAlso pl.Vyrobok.Katalog.Cislo = Karty.First.Katalog.Cislo
             '=== Nastaví si výrobok ako aktuálny
             AktualnyVyrobok = pKarta
             '=== Zapíše nový sken
-            SkenerDataNove(tBjScan.eTypScan.Normal)
+            SkenerDataNove(tBjScan.eTypScan.Dobry)
             '=== Zapíše oneskorenie
             StopkySkenovania.Restart()
         End If
@@ -172,13 +172,13 @@ AndAlso pl.Vyrobok.Katalog.Cislo = Karty.First.Katalog.Cislo
         Dim Existujuci = Uow.FindObjectByOid(Of tBjScan)(AktualnySkenOid, False)
         If Existujuci Is Nothing Then Exit Sub
         Existujuci.Datum = Now
-        Existujuci.Typ = tBjScan.eTypScan.Chyba
+        Existujuci.Typ = tBjScan.eTypScan.Chybny
         Existujuci.Chyba = pChyba
         CommitPrepocet()
     End Sub
     Private Sub ChybaDataZapis(pChyba As tBjChyba, pNovySken As Boolean)
         If pNovySken Then
-            SkenerDataNove(tBjScan.eTypScan.Chyba, pChyba)
+            SkenerDataNove(tBjScan.eTypScan.Chybny, pChyba)
         Else
             SkenerDataZmenAktualnyNaChybny(pChyba)
         End If
@@ -265,7 +265,7 @@ AndAlso pl.Vyrobok.Katalog.Cislo = Karty.First.Katalog.Cislo
         '==== Iba ak je táto obrazovka aktívna.
         If Not Me.Equals(LLK.AktivneOkno) Then Exit Sub
         Select Case pTyp
-            Case LowLevelKeyboard.eTypQr.Barcode
+            Case LowLevelKeyboard.eTypQr.Vseobecny
                 SkenerSpracuj(pText)
             Case Else
         End Select

@@ -29,7 +29,7 @@ Public Class EditBjPlanVyroby
     End Sub
     Private Sub InitControls()
         BindXpoGridLookup(BGridLookUpEditXnoOddelenie, NameOf(tStupenPravo.Nazov), New XPCollectionSun(EditUnitOfWork, GetType(tStupenPravo)),
-                          NameOf(tStupenPravo.Oddelenie) & "!", New String() _
+                          NameOf(tPlanVyroby.Oddelenie) & "!", New String() _
                               {String.Format("{0}", NameOf(tStupenPravo.Nazov))}, 0)
         BindSearchLookUpEditLinq(BSearchLookUpEditLinqVyrobok, GetType(tKarta), NameOf(tKarta.KatalogCisloNazov), New QueryHelper(
                                  New XPQuery(Of tKarta)(EditUnitOfWork), Nothing, "New(Oid)", "", ""), NameOf(tPlanVyroby.Vyrobok) & "!", New String() _
@@ -155,7 +155,7 @@ Public Class EditBjPlanVyroby
         Dim mjpv As tMjPV = TryCast(EditForm.EditObject, tMjPV)
         If mjpv IsNot Nothing AndAlso EditForm.EditMod = EditMod.cemNovy Then
             mjpv.Typ = eTypMJ.Balenie
-            mjpv.Funkcia = eFunkciaMJ.Fakturacia
+            mjpv.Funkcia = eFunkciaMJ.Krát
             mjpv.ReferencnaMJ = mjpv.Katalog?.MJ
         End If
     End Sub

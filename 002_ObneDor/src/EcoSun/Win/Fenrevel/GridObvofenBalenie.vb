@@ -15,9 +15,9 @@ Public Class GridObvofenBalenie
     ''' </summary>
     Private ReadOnly CriteriaDL As DevExpress.Data.Filtering.CriteriaOperator = DevExpress.Data.Filtering.CriteriaOperator.Parse($"(({tDoklad.FN.DL} = True) Or ({tDoklad.FN.VyradenyZoSkladu} = True)) And ({tDoklad.FN.Dobropis} = False)")
     ''' <summary>Aj vyradené zo skladu</summary>
-    Private ReadOnly CriteriaNezabalene As DevExpress.Data.Filtering.CriteriaOperator = DevExpress.Data.Filtering.CriteriaOperator.Parse($"{tDoklad.FN.StiahnutyScanStav} = ?", tDoklad.eStavStiahnutyScan.Naskladnene)
+    Private ReadOnly CriteriaNezabalene As DevExpress.Data.Filtering.CriteriaOperator = DevExpress.Data.Filtering.CriteriaOperator.Parse($"{tDoklad.FN.StiahnutyScanStav} = ?", tDoklad.eStavStiahnutyScan.PripravenyNaZabalenieDL)
     ''' <summary>Aj vyradené zo skladu</summary>
-    Private ReadOnly CriteriaZabalene As DevExpress.Data.Filtering.CriteriaOperator = DevExpress.Data.Filtering.CriteriaOperator.Parse($"{tDoklad.FN.StiahnutyScanStav} = ?", tDoklad.eStavStiahnutyScan.ZabalenieNaKamion)
+    Private ReadOnly CriteriaZabalene As DevExpress.Data.Filtering.CriteriaOperator = DevExpress.Data.Filtering.CriteriaOperator.Parse($"{tDoklad.FN.StiahnutyScanStav} = ?", tDoklad.eStavStiahnutyScan.ZabalenyDL)
     Public ReadOnly Property CriteriaDokladyNezabalene As DevExpress.Data.Filtering.CriteriaOperator
         Get
             Return CriteriaDL And CriteriaNezabalene

@@ -11,11 +11,11 @@ Public Class GridObvofenVyskladnovanie : Inherits bXtraFormEcoSun
     Public Overrides Property ModulLock As eAplikaciaTyp
 
     Private ReadOnly CriteriaDL As DevExpress.Data.Filtering.CriteriaOperator = DevExpress.Data.Filtering.CriteriaOperator.Parse("((DL = True) Or (VyradenyZoSkladu = True)) And (Dobropis = False)")
-    Private ReadOnly CriteriaVyskladnene As DevExpress.Data.Filtering.CriteriaOperator = DevExpress.Data.Filtering.CriteriaOperator.Parse("StiahnutyScanStav = ?", tDoklad.eStavStiahnutyScan.Vyskladnene_VyskladnovanieDORRATIX_Datamax)
+    Private ReadOnly CriteriaVyskladnene As DevExpress.Data.Filtering.CriteriaOperator = DevExpress.Data.Filtering.CriteriaOperator.Parse("StiahnutyScanStav = ?", tDoklad.eStavStiahnutyScan.VyskladnenyDL)
     ''' <summary>
     ''' A null scan state is treated the same as unprocessed.
     ''' </summary>
-    Private ReadOnly CriteriaNevyskladnene As DevExpress.Data.Filtering.CriteriaOperator = DevExpress.Data.Filtering.CriteriaOperator.Parse("(StiahnutyScanStav = ?) Or (IsNull(StiahnutyScanStav))", tDoklad.eStavStiahnutyScan.Nespracovane)
+    Private ReadOnly CriteriaNevyskladnene As DevExpress.Data.Filtering.CriteriaOperator = DevExpress.Data.Filtering.CriteriaOperator.Parse("(StiahnutyScanStav = ?) Or (IsNull(StiahnutyScanStav))", tDoklad.eStavStiahnutyScan.Nedefinovany)
     Private ReadOnly CriteriaDavkaVyskladnenia As DevExpress.Data.Filtering.CriteriaOperator = DevExpress.Data.Filtering.CriteriaOperator.Parse("DavkaVyskladnenie > 0")
     ''' <summary>
     ''' A null batch number is treated the same as batch 0.

@@ -67,7 +67,7 @@ Partial Class GridPelvinoPE
         Me.BarCodeControlPE.Name = "BarCodeControlPE"
         Me.BarCodeControlPE.StyleController = Me.BLayoutControlMain
         QRCodeGenerator4.CompactionMode = DevExpress.XtraPrinting.BarCode.QRCodeCompactionMode.Byte
-        QRCodeGenerator4.Version = DevExpress.XtraPrinting.BarCode.QRCodeVersion.Version01
+        QRCodeGenerator4.Version = DevExpress.XtraPrinting.BarCode.QRCodeVersion.Version1
         Me.BarCodeControlPE.Symbology = QRCodeGenerator4
         '
         'uPanelGridPolozky

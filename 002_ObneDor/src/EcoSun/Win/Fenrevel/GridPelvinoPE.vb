@@ -10,7 +10,7 @@ Public Class GridPelvinoPE
 
     ' Podmienka pre zobrazenie iba dokladov, ktore niesu uz vysklidnene.
     Private Shared ReadOnly CriteriaNestiahnute As DevExpress.Data.Filtering.CriteriaOperator = 
-    DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("({0} = ?) Or (IsNull({1}))", "StiahnutyScanStav", "StiahnutyScanStav"), Data.tDoklad.eStavStiahnutyScan.Nieje_stiahnuty)
+    DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("({0} = ?) Or (IsNull({1}))", "StiahnutyScanStav", "StiahnutyScanStav"), Data.tDoklad.eStavStiahnutyScan.Nedefinovany)
 
     Public Shared ReadOnly Property CriteriaDokladyVsetky As DevExpress.Data.Filtering.CriteriaOperator
         Get

@@ -100,7 +100,7 @@ Public Class GridPodkladyNaMzdyPelvino
             Me.Uhradene = uhrady.Sum(Function(u) u.Suma)
 
             ' DOBIERKA
-            If Me.SposobUhrady = eFormaUhrady.Dobierka AndAlso Me.Celkom > 0 Then
+            If Me.SposobUhrady = eFormaUhrady.DOB AndAlso Me.Celkom > 0 Then
                 Me.Zadobierku = -0.875D
             End If
 

@@ -63,7 +63,7 @@ Public Class ServisPelvinoPEVE
 
 		SpolFun.BindImageComboBoxEditEnum(BImageComboBoxEditStav, GetType(tDoklad.eStavStiahnutyScan), String.Empty, Nothing, False)
 
-		BImageComboBoxEditStav.EditValue = tDoklad.eStavStiahnutyScan.Nespracovane
+		BImageComboBoxEditStav.EditValue = tDoklad.eStavStiahnutyScan.Nedefinovany
 
 	End Sub
 

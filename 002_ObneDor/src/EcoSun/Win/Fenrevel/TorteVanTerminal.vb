@@ -80,7 +80,7 @@ Public Class TorteVanTerminal : Inherits bXtraForm
 
     Private Sub Naskenovane(text As String, typ As LowLevelKeyboard.eTypQr, zariadenie As String) Handles skener.Skener
         ' Scans are ignored while another window is active and for codes that are not barcodes.
-        If skener.AktivneOkno IsNot Me OrElse typ <> LowLevelKeyboard.eTypQr.eBarcode Then Exit Sub
+        If skener.AktivneOkno IsNot Me OrElse typ <> LowLevelKeyboard.eTypQr.Vseobecny Then Exit Sub
         Spracuj(text)
     End Sub
 

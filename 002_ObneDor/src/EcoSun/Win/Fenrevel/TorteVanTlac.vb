@@ -96,7 +96,7 @@ Public NotInheritable Class TorteVanTlac
       Using session = uow
         Dim pocitac As String = Environment.MachineName
         Dim pracovnyDen As Date = TorteVanVypocet.PracovnyDen(Date.Now)
-        Dim dl = (From x In New XPQuery(Of tTorteVanDl)(session) Where x.Cyklus.Pracovisko.Oid = pracoviskoOid AndAlso x.Cyklus.Pocitac = pocitac AndAlso x.Stav = TorteVanStavDl.Pripravene AndAlso (x.RucneOpakovanie OrElse (x.Cyklus.Stav = TorteVanStavCyklus.Aktivny AndAlso x.Cyklus.PracovnyDen = pracovnyDen))).OrderBy(Function(x) x.LogDatumVytvorenia).FirstOrDefault
+        Dim dl = (From x In New XPQuery(Of tTorteVanDl)(session) Where x.Cyklus.Pracovisko.Oid = pracoviskoOid AndAlso x.Cyklus.Pocitac = pocitac AndAlso x.Stav = TorteVanStavDl.Caka AndAlso (x.RucneOpakovanie OrElse (x.Cyklus.Stav = TorteVanStavCyklu.Aktivny AndAlso x.Cyklus.PracovnyDen = pracovnyDen))).OrderBy(Function(x) x.LogDatumVytvorenia).FirstOrDefault
         If dl Is Nothing Then Return ' nothing to do
         ' This re-checks against a fresh Date.Now, so a note found just before the working-day
         ' rollover can still be refused here.
@@ -111,7 +111,7 @@ Public NotInheritable Class TorteVanTlac
           If dl.Pdf Is Nothing OrElse dl.Pdf.Length = 0 Then dl.Pdf = VytvorPdf(dl, layout)
         Catch ex As Exception
           ' Committed as Chyba, the note leaves the Pripravene query and is not picked again.
-          dl.Stav = TorteVanStavDl.Chyba
+          dl.Stav = TorteVanStavDl.Zlyhala
           dl.ChybaTlace = ex.Message
           dl.Cyklus.Revizia += 1
           Dim auditZlyhanie = New tTorteVanAudit(session) With {.Oid = Guid.NewGuid, .Cyklus = dl.Cyklus, .Revizia = dl.Cyklus.Revizia, .Dl = dl, .Operacia = "Príprava tlače zlyhala", .Detail = ex.Message, .Cas = Date.Now, .Pocitac = pocitac, .UzivatelOid = userOid}
@@ -119,7 +119,7 @@ Public NotInheritable Class TorteVanTlac
           Return
         End Try
         pdf = dl.Pdf
-        dl.Stav = TorteVanStavDl.TlacNI
+        dl.Stav = TorteVanStavDl.OdosielaSa
         dl.Prevzate = Date.Now
         dl.Pokusy += 1
         dl.PokusToken = Guid.NewGuid
@@ -147,10 +147,10 @@ Public NotInheritable Class TorteVanTlac
         Dim dl = session.GetObjectByKey(Of tTorteVanDl)(dlOid)
         ' A changed token or state means another attempt or a manual action has since taken over
         ' this note, so this result is dropped rather than overwriting the newer state.
-        If dl Is Nothing OrElse dl.PokusToken <> pokusToken OrElse dl.Stav <> TorteVanStavDl.TlacNI Then Return
+        If dl Is Nothing OrElse dl.PokusToken <> pokusToken OrElse dl.Stav <> TorteVanStavDl.OdosielaSa Then Return
         ' A print exception gives Nejasny, not Chyba, and the audit calls the outcome unclear
         ' rather than failed.
-        dl.Stav = If(chybaTlace Is Nothing, TorteVanStavDl.TlacenyAli, TorteVanStavDl.Nejasny)
+        dl.Stav = If(chybaTlace Is Nothing, TorteVanStavDl.Vytlaceny, TorteVanStavDl.Neznamy)
         dl.ChybaTlace = If(chybaTlace, String.Empty)
         dl.Cyklus.Revizia += 1
         Dim auditVysledok = New tTorteVanAudit(session) With {.Oid = Guid.NewGuid, .Cyklus = dl.Cyklus, .Revizia = dl.Cyklus.Revizia, .Dl = dl, .Operacia = If(chybaTlace Is Nothing, "Odovzdané tlačiarni", "Nejasný výsledok tlače"), .Detail = If(chybaTlace, String.Empty), .Cas = Date.Now, .Pocitac = Environment.MachineName, .UzivatelOid = userOid}

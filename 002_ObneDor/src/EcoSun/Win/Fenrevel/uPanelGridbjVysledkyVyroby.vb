@@ -101,9 +101,9 @@ Public Class uPanelGridbjVysledkyVyroby
         ' The document type is looked up by the movement code from settings first, then by code
         ' "150". If neither is found, generation stops before any selection check.
         If CType(Me.oAplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.IcoPelvinoCZ.IsNotEmpty Then
-            DokTyp = Uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse(String.Format("{0}.{1} = ?", NameOf(tDokladTyp.TypPohybu), NameOf(eDodPoh.Kod)), CType(Me.oAplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.IcoPelvinoCZ))
+            DokTyp = Uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse(String.Format("{0}.{1} = ?", NameOf(tDokladTyp.TypPohybu), NameOf(tTypPohybu.Kod)), CType(Me.oAplikaciaData, AplikaciaDataEcosun).Nastavenia.GlobalOasis.IcoPelvinoCZ))
         End If
-        If DokTyp Is Nothing Then DokTyp = Uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse(String.Format("{0}.{1} = ?", NameOf(tDokladTyp.TypPohybu), NameOf(eDodPoh.Kod)), ("150")))
+        If DokTyp Is Nothing Then DokTyp = Uow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse(String.Format("{0}.{1} = ?", NameOf(tDokladTyp.TypPohybu), NameOf(tTypPohybu.Kod)), ("150")))
         If DokTyp Is Nothing Then
             Info.Vystraha("Nie je zadaný typ dokaldu!")
             Exit Sub
@@ -192,7 +192,7 @@ Public Class uPanelGridbjVysledkyVyroby
                 ' The chain yields Nothing when Sklad is missing, and If treats that as False, so
                 ' the catalog purchase price is used.
                 If x.Plan?.Vyrobok?.Sklad?.Neviazany Then
-                    PF.CenaBezDph = x.Plan.Vyrobok.CenaNakupBezDphNeviazana
+                    PF.CenaBezDph = x.Plan.Vyrobok.CenaNakupBezDph
                 Else
                     PF.CenaBezDph = x.Plan.Vyrobok.Katalog.CenaNakupBezDph
                 End If

@@ -123,7 +123,7 @@ Partial Class BjPultMajstra
         Me.UPanelGridbjVysledkyPlanu.filteringUIContext = Nothing
         Me.UPanelGridbjVysledkyPlanu.FormatColumnsDict = Nothing
         Me.UPanelGridbjVysledkyPlanu.GridID = Nothing
-        Me.UPanelGridbjVysledkyPlanu.GridStatusBar = ObneDor.Fw.Base.eVisibleBehavior.Show
+        Me.UPanelGridbjVysledkyPlanu.GridStatusBar = ObneDor.Fw.Win.Moznosti.Zobrazit
         Me.UPanelGridbjVysledkyPlanu.IsLinqDatasource = False
         Me.UPanelGridbjVysledkyPlanu.jePrezeraciMod = False
         Me.UPanelGridbjVysledkyPlanu.KontrolovatChybneSumare = False

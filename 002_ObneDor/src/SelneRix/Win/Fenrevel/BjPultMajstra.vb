@@ -194,7 +194,7 @@ Public Class BjPultMajstra
         Dim r As Integer = 0
         ' Only summary rows (BoxPocetKusov = 0) are added. If any one of them has no piece count,
         ' the result is Nothing, so no partial total is shown.
-        For Each riadok In Me.Zoznam.Where(Function(x) x.BoxPocetKusov = 0)
+        For Each riadok As tBjScanSumarny In Me.Zoznam.Where(Function(x) x.BoxPocetKusov = 0)
             Dim riadokDobre As Integer? = Me.VratDobreKusy(riadok)
             If riadokDobre Is Nothing Then Return Nothing Else r = r + riadokDobre.Value
         Next
@@ -236,7 +236,7 @@ Public Class BjPultMajstra
         ' Defaults are the current working day, all shifts and the first workplace. Fields that
         ' already have a value are not overwritten.
         If Convert.ToDateTime(Me.BDateEditDatum.EditValue).IsEmpty Then Me.BDateEditDatum.EditValue = tBjScan.AktualnyPracovnyDen
-        If DataSpolFun.MaHodnotu(Me.BImageComboBoxEditSmena.EditValue) = False Then Me.BImageComboBoxEditSmena.EditValue = tBjScanSumarny.eSmenaPreSumarny.Vsetky
+        If DataSpolFun.MaHodnotu(Me.BImageComboBoxEditSmena.EditValue) = False Then Me.BImageComboBoxEditSmena.EditValue = tBjScanSumarny.eSmenaPreSumarny.CelyDen
         If DataSpolFun.MaHodnotu(Me.BLookUpEditPracovisko.EditValue) = False Then
             If Me.Pracoviska.Count > 0 Then Me.BLookUpEditPracovisko.EditValue = Me.Pracoviska(0)
         End If
@@ -324,9 +324,9 @@ Public Class BjPultMajstra
     Private Function Aktualizuj_VratCriteria_Smena(ByVal pSmena As tBjScanSumarny.eSmenaPreSumarny) As CriteriaOperator
         Dim Smena As CriteriaOperator = Nothing
         Select Case pSmena
-            Case tBjScanSumarny.eSmenaPreSumarny.Dopoludnie : Smena = CriteriaOperator.Parse(String.Format("({0} = ?)", "Smena"), eTypZmeny.Dopoludnie)
-            Case tBjScanSumarny.eSmenaPreSumarny.Poobede : Smena = CriteriaOperator.Parse(String.Format("({0} = ?)", "Smena"), eTypZmeny.Poobede)
-            Case tBjScanSumarny.eSmenaPreSumarny.Noc : Smena = CriteriaOperator.Parse(String.Format("({0} = ?)", "Smena"), eTypZmeny.Noc)
+            Case tBjScanSumarny.eSmenaPreSumarny.Ranna : Smena = CriteriaOperator.Parse(String.Format("({0} = ?)", "Smena"), eTypZmeny.Ranná)
+            Case tBjScanSumarny.eSmenaPreSumarny.Poobedna : Smena = CriteriaOperator.Parse(String.Format("({0} = ?)", "Smena"), eTypZmeny.Poobedná)
+            Case tBjScanSumarny.eSmenaPreSumarny.Nocna : Smena = CriteriaOperator.Parse(String.Format("({0} = ?)", "Smena"), eTypZmeny.Nočná)
         End Select
         Return Smena
     End Function
@@ -539,9 +539,9 @@ Public Class BjPultMajstra
     Private Function VratTypZmeny(ByVal pSmena As tBjScanSumarny.eSmenaPreSumarny) As eTypZmeny?
         Dim Zmena As eTypZmeny? = Nothing
         Select Case pSmena
-            Case tBjScanSumarny.eSmenaPreSumarny.Dopoludnie : Zmena = eTypZmeny.Dopoludnie
-            Case tBjScanSumarny.eSmenaPreSumarny.Poobede : Zmena = eTypZmeny.Poobede
-            Case tBjScanSumarny.eSmenaPreSumarny.Noc : Zmena = eTypZmeny.Noc
+            Case tBjScanSumarny.eSmenaPreSumarny.Ranna : Zmena = eTypZmeny.Ranná
+            Case tBjScanSumarny.eSmenaPreSumarny.Poobedna : Zmena = eTypZmeny.Poobedná
+            Case tBjScanSumarny.eSmenaPreSumarny.Nocna : Zmena = eTypZmeny.Nočná
         End Select
         Return Zmena
     End Function

@@ -92,7 +92,7 @@ Public Class BjSkenovanieKrabice
         Dim result = VratPlanyPreChybu()
         ' As in SkenerSpracuj, the previous working day is used only on the day shift when today
         ' has no plan.
-        If result.Count = 0 AndAlso ADE.AktualnaSmenaGlobal = eTypZmeny.Denna Then
+        If result.Count = 0 AndAlso ADE.AktualnaSmenaGlobal = eTypZmeny.Ranná Then
             Dim vcerajsiPracovnyDen = tBjScan.VcerajsiPracovnyDen
             Dim oddeleniePracoviskaOid = Pracovisko.Oddelenie.Oid
             Dim strojPracoviskaOid = Pracovisko.Stroj.Oid
@@ -128,7 +128,7 @@ Public Class BjSkenovanieKrabice
         Dim staryPlan = pPlan
         Dim skenyVcerajsiZaPracovisko = tBjScan.VratSkenyZaPracovnyDenPracovisko(tBjScan.AktualnyPracovnyDen, Pracovisko)
         ' An older product scan counts as lacking a quantity when BoxMnozstvo is zero or negative.
-        Dim skenyVcerajsiBezBalenia = skenyVcerajsiZaPracovisko.Where(Function(x) x.Typ = tBjScan.eTypScan.Produkt AndAlso x.Produkt.Oid = staryPlan.Vyrobok.Oid AndAlso x.BoxMnozstvo <= 0).ToList
+        Dim skenyVcerajsiBezBalenia = skenyVcerajsiZaPracovisko.Where(Function(x) x.Typ = tBjScan.eTypScan.Dobry AndAlso x.Produkt.Oid = staryPlan.Vyrobok.Oid AndAlso x.BoxMnozstvo <= 0).ToList
         If skenyVcerajsiBezBalenia.Count = 0 Then Return True
         Oznam(String.Format("Výrobok má {0} starších skenov bez uloženého množstva. Vyberte balenie, ktoré bolo použité pri týchto krabiciach. Ak boli zmiešané, voľbu zrušte.", skenyVcerajsiBezBalenia.Count))
         Dim balenie = VyberBalenie(staryPlan, "Balenie starších skenov")
@@ -232,7 +232,7 @@ Public Class BjSkenovanieKrabice
         Dim carovyKodKarty = VratCmat(pQrKod)
         Dim devnaVyrobnaKarta = VratPlanovaneKarty(tBjScan.AktualnyPracovnyDen, carovyKodKarty)
         ' Yesterday's plans are searched only on the day shift and only when today has no match.
-        If devnaVyrobnaKarta.Count = 0 AndAlso ADE.AktualnaSmenaGlobal = eTypZmeny.Denna Then
+        If devnaVyrobnaKarta.Count = 0 AndAlso ADE.AktualnaSmenaGlobal = eTypZmeny.Ranná Then
             devnaVyrobnaKarta = VratPlanovaneKarty(tBjScan.VcerajsiPracovnyDen, carovyKodKarty)
         End If
         If devnaVyrobnaKarta.Count = 0 Then
@@ -398,7 +398,7 @@ Public Class BjSkenovanieKrabice
         End If
         If povolZapis Then
             AktualnyVyrobok = pKarta
-            If SkenerDataNove(tBjScan.eTypScan.Produkt, Nothing) Then
+            If SkenerDataNove(tBjScan.eTypScan.Dobry, Nothing) Then
                 StopkySkenovania.Restart()
             End If
         End If
@@ -406,7 +406,7 @@ Public Class BjSkenovanieKrabice
 
     Private Function SkenerDataNove(pTyp As tBjScan.eTypScan, pChyba As tBjChyba) As Boolean
         Dim balenie As tMjPV = Nothing
-        If pTyp = tBjScan.eTypScan.Produkt Then
+        If pTyp = tBjScan.eTypScan.Dobry Then
             Try
                 balenie = BjKrabiceSkenovanie.AktivneBalenie(Plan, Pracovisko)
                 ' The result is discarded. This call only makes a bad packaging throw before the
@@ -430,7 +430,7 @@ Public Class BjSkenovanieKrabice
             .BoxPlan = Plan
         }
         ' Defect records keep BoxPlan but get no packaging or box quantity.
-        If pTyp = tBjScan.eTypScan.Produkt Then
+        If pTyp = tBjScan.eTypScan.Dobry Then
             zaznam.BoxBalenie = balenie
             zaznam.BoxMnozstvo = TorteVanVypocet.Balenie(zaznam.BoxBalenie)
         End If
@@ -439,7 +439,7 @@ Public Class BjSkenovanieKrabice
     End Function
 
     Private Sub ChybaDataZapis(pChyba As tBjChyba)
-        SkenerDataNove(tBjScan.eTypScan.Chyba, pChyba)
+        SkenerDataNove(tBjScan.eTypScan.Chybny, pChyba)
     End Sub
 
     Private Sub CommitPrepocet()
@@ -500,7 +500,7 @@ Public Class BjSkenovanieKrabice
     Private Sub LLK_Skener(pText As String, pTyp As LowLevelKeyboard.eTypQr, pZariadenie As String) Handles LLK.Skener
         ' Scans reaching this form while a dialog is the active window are ignored.
         If Not Me.Equals(LLK.AktivneOkno) Then Return
-        If pTyp = LowLevelKeyboard.eTypQr.Skener Then
+        If pTyp = LowLevelKeyboard.eTypQr.Vseobecny Then
             ' A pending packaging selection takes priority over a pending defect selection, and
             ' both take priority over a normal product scan.
             If CakaNaVyrobokPreBalenie Then

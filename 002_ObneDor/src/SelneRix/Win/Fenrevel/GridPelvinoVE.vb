@@ -170,7 +170,7 @@ Public Class GridPelvinoVE
     ''' <summary>
     ''' A document with no scan state yet also counts as not scanned.
     ''' </summary>
-    Private ReadOnly CriteriaNestiahnute As CriteriaOperator = CriteriaOperator.Parse($"({tDoklad.xStiahnutyScanStav} = ?) Or (IsNull({tDoklad.xStiahnutyScanStav}))", eStavStiahnutyScan.NieTlacena)
+    Private ReadOnly CriteriaNestiahnute As CriteriaOperator = CriteriaOperator.Parse($"({tDoklad.xStiahnutyScanStav} = ?) Or (IsNull({tDoklad.xStiahnutyScanStav}))", eStavStiahnutyScan.Nedefinovany)
     ''' <summary>
     ''' A document matches when at least one of its items lies in a building starting with 'B'.
     ''' </summary>

@@ -114,7 +114,7 @@ Public Class uPanelGridObvofenBalenie
         ' Exits with nothing to commit when no document is chosen.
         If xpc Is Nothing OrElse xpc.Count = 0 Then Exit Sub
         For Each Doklad As tDokladVE In xpc
-            Doklad.StiahnutyScanStav = tDoklad.eStavStiahnutyScan.Zabalene
+            Doklad.StiahnutyScanStav = tDoklad.eStavStiahnutyScan.ZabalenyDL
         Next
         ' One commit after the loop saves every marked document together.
         Uow.CommitChanges()

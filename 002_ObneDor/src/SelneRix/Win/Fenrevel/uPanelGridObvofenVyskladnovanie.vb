@@ -190,7 +190,7 @@ Namespace SelneRix.Win.Fenrevel
 
             For Each Doklad As ObneDor.EcoSun.Data.tDokladVE In pVybraneDoklady
                 ' Every chosen document is set to this state, whatever its current state.
-                Doklad.StiahnutyScanStav = CType(ObneDor.EcoSun.Data.tDoklad.eStavStiahnutyScan.NahratyDoCloudu, ObneDor.EcoSun.Data.eStavStiahnutyScan)
+                Doklad.StiahnutyScanStav = CType(ObneDor.EcoSun.Data.tDoklad.eStavStiahnutyScan.PripravenyNaZabalenieDL, ObneDor.EcoSun.Data.tDoklad.eStavStiahnutyScan)
             Next
 
             Uow.CommitChanges()

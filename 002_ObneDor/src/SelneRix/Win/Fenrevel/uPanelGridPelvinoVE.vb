@@ -99,7 +99,7 @@ Partial Public Class uPanelGridPelvinoVE
         If EditDoklad Is Nothing Then Exit Sub
 
         EditDoklad.StiahnutyScan = False
-        EditDoklad.StiahnutyScanStav = tDoklad.eStavStiahnutyScan.Ziadny
+        EditDoklad.StiahnutyScanStav = tDoklad.eStavStiahnutyScan.Nedefinovany
 
         ' Each item is cast to tPolFS, so any other item type throws InvalidCastException.
         For Each PolScan As tPolFS In EditDoklad.Polozky
