@@ -89,6 +89,8 @@ Public Enum eTypStav
     Ziaden = Nic ' g003f: 003 TlacakObjektPam's spelling
     ' g002: 002's name of a plain print row (TlacakObjektFenrevel)
     Standardny = Nic
+    ' s18c: 002 TlacakObjektShop's name of a plain preview row (Sumárny prehľad predaja)
+    <System.ComponentModel.Browsable(False)> preview = Nic
     ' g002: 002's print dialogs: a user's own report row (ChcemPridatVlastne with its ParentIndex), a row with own reports
     Vlastny = jeVlastny
     Vlastne = jeVlastny

@@ -580,6 +580,8 @@ Public Enum eCenoveHladiny
     <Browsable(False)> <Description("Veľkoobchod")> Velkoobchod = 71
     <Browsable(False)> <Description("S DPH")> S_DPH = 72
     <Browsable(False)> <Description("Distribútorská cena")> eDistributorskaCena = 73
+    ' s18c: the internal level 002 EditShopZakaznickaKartaTyp always removes from a card type's price choices
+    <Browsable(False)> <Description("Interná")> Interna = 74
 End Enum
 
 Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu

@@ -336,7 +336,7 @@ Partial Public Class FiscalEcoSun
         End Select
         Return Nothing
     End Function
-    Public Function Start(ByVal AppData As AplikaciaDataEcosun, ByVal VynutitInicializaciu As Boolean, Optional ByRef LastError As String = "") As Boolean
+    Public Function Start(ByVal AppData As AplikaciaDataEcosun, Optional ByVal VynutitInicializaciu As Boolean = False, Optional ByRef LastError As String = "") As Boolean
 
         Dim vReinicializacia As Boolean = False
 

@@ -48,6 +48,8 @@ Partial Public Class FiscalEcoSun
         <System.ComponentModel.Browsable(False)> Casio2000VZ = 16
         ' s17g002z: the other version's virtual eKasa (002 SelneRix shopZasuvkaStav shows no device totals for it); no driver of this kind in the build
         <System.ComponentModel.Browsable(False)> eKasaVirtualna = 17
+        ' s18c: the other version's newer ObneDor fiscal module (002 TlacakShopPrehladPredaja cancels QR payments through it); no driver of this kind in the build
+        <System.ComponentModel.Browsable(False)> ObneDor_fw_fiskal_2_1_52_a_vyssi = 18
     End Enum
 
     Public Enum eEmulatorRezim

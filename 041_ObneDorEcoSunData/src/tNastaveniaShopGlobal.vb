@@ -685,6 +685,24 @@ Public Class tNastaveniaShopGlobal
         <System.ComponentModel.Browsable(False)> Vernostna = 19
         <System.ComponentModel.Browsable(False)> Sumbalicek = 20
         <System.ComponentModel.Browsable(False)> SumKarta = 21
+        ' s18c: names of the other version 002's customer-card type windows (EditShopZakaznickaKartaTyp, ...TypSkupina) use; hidden, next free values
+        <System.ComponentModel.Browsable(False)> StalaZlavaVPercentach = 22
+        <System.ComponentModel.Browsable(False)> StalaZlavaCenovaHladina = 23
+        <System.ComponentModel.Browsable(False)> StalaZlavaObChladu = 24
+        <System.ComponentModel.Browsable(False)> SkupinaPodnikov = 25
+        <System.ComponentModel.Browsable(False)> ParnyMesiac = 26
+        <System.ComponentModel.Browsable(False)> SkupZlavVPerc = 27
+        <System.ComponentModel.Browsable(False)> ObratovaZlavaQvantum = 28
+        <System.ComponentModel.Browsable(False)> StalaZlavaObChladuAPercenta = 29
+        <System.ComponentModel.Browsable(False)> SpravPrislusnZakaznickuKartu = 30
+        <System.ComponentModel.Browsable(False)> NeniZadanoNiejeZlava = 31
+        <System.ComponentModel.Browsable(False)> ZakaznickaKartaPodskupinyNeniZlava = 32
+        <System.ComponentModel.Browsable(False)> ZakaznickaKartaProdukty = 33
+        <System.ComponentModel.Browsable(False)> ZakaznickaKartaProduktySPodskupinama = 34
+        <System.ComponentModel.Browsable(False)> ZakaznickaKartaSkupinaObe = 35
+        <System.ComponentModel.Browsable(False)> ZakaznickaKartaZnacky = 36
+        <System.ComponentModel.Browsable(False)> ZakaznickaKartaPodskupina = 37
+        <System.ComponentModel.Browsable(False)> ZakaznickaKartaSal = 38
     End Enum
 
     ''' <summary>

@@ -50,7 +50,7 @@ Public Class EditDruhyPlatidiel
     ' caption under the same check.
     If AplikaciaData.Licencie.AppJU Then
       BindXpoGridLookup(BGridLookUpEditUcet, "DruhPohybu",
-                           New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tPohybCleneniePenaznyDennik), DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? or {1}=?", "PV", "PrijemVydaj"), eJUPV.Prijem, eJUprijmyVydavky.Vydavok), False),
+                           New XPServerCollectionSourceSun(EditUnitOfWork, GetType(tPohybCleneniePenaznyDennik), DevExpress.Data.Filtering.CriteriaOperator.Parse(String.Format("{0} = ? or {1}=?", "PV", "PrijemVydaj"), eJUPV.Príjem, eJUprijmyVydavky.Vydaj), False),
                            String.Format("{0}!", "PohybClenenie"), New String() {"DruhPohybu", "NazovPohybu"}, 0)
     Else
 

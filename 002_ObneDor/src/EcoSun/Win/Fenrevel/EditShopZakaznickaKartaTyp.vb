@@ -107,36 +107,36 @@ Public Class EditShopZakaznickaKartaTyp
     End Sub
 
     Private Sub OdstranNepouzivaneCeny(pPrvok As Fw.Win.bImageComboBoxEdit)
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny1 = eCharakterCeny.eNepouzitelne Then
-            pPrvok.OdstranItem(eCenoveHladiny.Hladina1)
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny1 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eCenoveHladiny.Cena_1)
         End If
 
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny2 = eCharakterCeny.eNepouzitelne Then
-            pPrvok.OdstranItem(eCenoveHladiny.Hladina2)
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny2 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eCenoveHladiny.Cena_2)
         End If
 
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny3 = eCharakterCeny.eNepouzitelne Then
-            pPrvok.OdstranItem(eCenoveHladiny.Hladina3)
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny3 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eCenoveHladiny.Cena_3)
         End If
 
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny4 = eCharakterCeny.eNepouzitelne Then
-            pPrvok.OdstranItem(eCenoveHladiny.Hladina4)
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny4 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eCenoveHladiny.Cena_4)
         End If
 
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny5 = eCharakterCeny.eNepouzitelne Then
-            pPrvok.OdstranItem(eCenoveHladiny.Hladina5)
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny5 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eCenoveHladiny.Cena_5)
         End If
 
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny6 = eCharakterCeny.eNepouzitelne Then
-            pPrvok.OdstranItem(eCenoveHladiny.Hladina6)
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny6 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eCenoveHladiny.Cena_6)
         End If
 
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny7 = eCharakterCeny.eNepouzitelne Then
-            pPrvok.OdstranItem(eCenoveHladiny.Hladina7)
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny7 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eCenoveHladiny.Cena_7)
         End If
 
-        If ADE.Nastavenia.GlobalOasis.CharakterCeny8 = eCharakterCeny.eNepouzitelne Then
-            pPrvok.OdstranItem(eCenoveHladiny.Hladina8)
+        If ADE.Nastavenia.GlobalOasis.CharakterCeny8 = eCharakterCeny.Nepoužívať Then
+            pPrvok.OdstranItem(eCenoveHladiny.Cena_8)
         End If
 
         ' The internal price level is always removed, whatever the price settings are.

@@ -235,7 +235,7 @@ Partial Class GridShopPredaj
     Friend WithEvents Root As Fw.Win.bLayoutControlGroup
     Friend WithEvents uPanelGridShopPredaj As Fenrevel.uPanelGridShopPredaj
     Friend WithEvents LayoutControlItem1 As Fw.Win.bLayoutControlItem
-    Friend WithEvents uPanelGridShopPredajPol As ObneDor.SelneRix.Win.Fenrevel.uPanelGridShopPredajPol
+    Friend WithEvents uPanelGridShopPredajPol As ObneDor.EcoSun.Win.Fenrevel.uPanelGridShopPredajPol
     Friend WithEvents TabbedControlGroup1 As DevExpress.XtraLayout.TabbedControlGroup
     Friend WithEvents LayoutControlGroup1 As Fw.Win.bLayoutControlGroup
     Friend WithEvents LayoutControlItem2 As Fw.Win.bLayoutControlItem

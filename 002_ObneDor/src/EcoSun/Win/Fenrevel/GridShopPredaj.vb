@@ -37,7 +37,7 @@ Public Class GridShopPredaj
                 ' In a calendar year the period number is compared directly with the current
                 ' month.
                 If (CStr(pAppWin.AplikaciaData.ROT.AppRok.Rok).ToInteger = Year(Now)) = False Or Not pAppWin.ROT.Obdobie = Month(Now) Then
-                    lAppWin = VytvorAppDataPodlaRokuAObdobia(pAppWin.AplikaciaData, Year(Now), Month(Now), pAppWin.AplikaciaData.ROT.Aplikacia).odkazAplikaciaWin
+                    lAppWin = DatoveFunkcieEcosun.VytvorAppDataPodlaRokuAObdobia(pAppWin.AplikaciaData, Year(Now), Month(Now), pAppWin.AplikaciaData.ROT.Aplikacia).odkazAplikaciaWin
                 End If
             End If
         Else
@@ -48,7 +48,7 @@ Public Class GridShopPredaj
             If Not Fw.Base.Systemove.ServisnyMod Then
                 If Not (IznZaznam Is Nothing) Then
                     If (pAppWin.AplikaciaData.ROT.AppRok.Rok <> IznZaznam.rok) OrElse Not pAppWin.ROT.Obdobie = IznZaznam.ObdobieZDatumu(Today) Then
-                        lAppWin = VytvorAppDataPodlaRokuAObdobia(pAppWin.AplikaciaData, CInt(IznZaznam.rok), IznZaznam.ObdobieZDatumu(Today), pAppWin.AplikaciaData.ROT.Aplikacia).odkazAplikaciaWin
+                        lAppWin = DatoveFunkcieEcosun.VytvorAppDataPodlaRokuAObdobia(pAppWin.AplikaciaData, CInt(IznZaznam.rok), IznZaznam.ObdobieZDatumu(Today), pAppWin.AplikaciaData.ROT.Aplikacia).odkazAplikaciaWin
                     End If
                 End If
             End If

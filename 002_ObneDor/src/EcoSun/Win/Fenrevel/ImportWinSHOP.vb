@@ -209,7 +209,7 @@ Partial Class ImportWinSHOP
             For lIndex As Integer = 1 To 12
                 lStruct = New ListImpObdobie
                 lStruct.Cislo = lIndex.ToString
-                lStruct.Nazov = " - " + Fw.Base.PomocneFunkcie.NazovMesiacaSk(lIndex)
+                lStruct.Nazov = " - " + Fw.Data.PomocneFunkcie.NazovMesiacaSk(lIndex)
                 lZoznam.Add(lStruct)
             Next
 

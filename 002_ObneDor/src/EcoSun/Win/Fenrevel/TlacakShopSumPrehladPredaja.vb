@@ -38,7 +38,7 @@ Public Class TlacakShopSumPrehladPredaja
         MainCollection = New ObneDor.Fw.Data.XPCollectionSunDisplay(Uow, TypCollection, False)
 
         ' The report layout comes from the tree node's own repx name.
-        Dim lParam As New ObneDor.EcoSun.Data.ReportParObjEcoSun With {.RozlozenieReportu = oTlacakTree.NazovRepxVlastne}
+        Dim lParam As New ReportParObjEcoSun With {.RozlozenieReportu = oTlacakTree.NazovRepxVlastne}
 
         If MyBase.Tlac(TypTlace, TypDokumentuTlace) Then
             If PripravMainKolekciu(TypTlace) Then
@@ -117,8 +117,8 @@ Public Class TlacakShopSumPrehladPredaja
         uzaver.Paragony = mojeParagony
         parentTlacakParam.objtParametreReport.Nadpis1 = TriedenieDPK.Text
 
-        uzaver.Obrat_UhradyPredaj = mojeParagony.Where(Function(p) p.TypHlavicky = tParagon.eTypHlavicky.Predaj).Select(Function(p) p.Celkom).Sum()
-        uzaver.Obrat_FA = mojeParagony.Where(Function(p) p.TypHlavicky = tParagon.eTypHlavicky.Uhrady).Select(Function(p) p.Celkom).Sum()
+        uzaver.Obrat_UhradyPredaj = mojeParagony.Where(Function(p) p.TypHlavicky = tParagon.eTypHlavicky.Normalna).Select(Function(p) p.Celkom).Sum()
+        uzaver.Obrat_FA = mojeParagony.Where(Function(p) p.TypHlavicky = tParagon.eTypHlavicky.UhradaFaktury).Select(Function(p) p.Celkom).Sum()
         ' This total sums every receipt whatever its header type, so it can exceed the two totals
         ' above.
         uzaver.Obrat_Celkom = mojeParagony.Select(Function(p) p.Celkom).Sum()

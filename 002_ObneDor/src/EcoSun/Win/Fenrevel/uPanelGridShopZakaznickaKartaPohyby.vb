@@ -94,10 +94,10 @@ Public Class uPanelGridShopZakaznickaKartaPohyby
 
         Dim f As EditShopPredaj = Nothing
         Select Case ADE.Nastavenia.PocitacShop.ObrazovkaTyp
-            Case FiscalEcoSun.eTypObrazovky.Klasik
+            Case FiscalEcoSun.eTypObrazovky.Klasicka
                 ' The form gets the same session that loaded the receipt.
                 f = New EditShopPredajKlasik(oAplikaciaWin, Nothing, EditShopPredaj.eEditModShop.Prezeranie, paragon.Oid, Nothing, EditShopPredaj.eSpracovanieDoklad.Ziadne, uow, "")
-            Case FiscalEcoSun.eTypObrazovky.Dotykovy
+            Case FiscalEcoSun.eTypObrazovky.Dotykova
                 f = New EditShopPredajTouch(oAplikaciaWin, Nothing, EditShopPredaj.eEditModShop.Prezeranie, paragon.Oid, Nothing, EditShopPredaj.eSpracovanieDoklad.Ziadne, uow, "")
         End Select
 

@@ -298,14 +298,14 @@ Public Class uPanelGridShopZasuvka
             ' passed as is.
             Select Case stav.Zasuvka
                 Case Is > 0
-                    PohybZasuvky = tZasuvka.eZasuvkaPohyb.VydajHotovost
+                    PohybZasuvky = tZasuvka.eZasuvkaPohyb.Vyber
                 Case Is < 0
-                    PohybZasuvky = tZasuvka.eZasuvkaPohyb.VkladHotovost
+                    PohybZasuvky = tZasuvka.eZasuvkaPohyb.Vklad
                 ' A zero balance already returned above, so this branch only guards.
                 Case Else
-                    PohybZasuvky = tZasuvka.eZasuvkaPohyb.Neurceny
+                    PohybZasuvky = tZasuvka.eZasuvkaPohyb.Nedefinovany
             End Select
-            If PohybZasuvky = tZasuvka.eZasuvkaPohyb.Neurceny Then
+            If PohybZasuvky = tZasuvka.eZasuvkaPohyb.Nedefinovany Then
                 Exit Sub
             End If
 

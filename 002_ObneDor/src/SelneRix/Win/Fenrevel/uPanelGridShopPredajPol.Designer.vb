@@ -1,4 +1,4 @@
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class uPanelGridShopPredajPol
     Inherits ObneDor.Fw.Win.uPanelGrid

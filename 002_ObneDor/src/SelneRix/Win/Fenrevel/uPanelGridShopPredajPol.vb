@@ -3,7 +3,7 @@ Imports DevExpress.XtraEditors.ViewInfo
 Imports ObneDor.Fw.Win
 
 
-Namespace SelneRix.Win.Fenrevel
+Namespace EcoSun.Win.Fenrevel
 Public Class uPanelGridShopPredajPol
 
     Public Sub New()
