@@ -642,6 +642,8 @@ Public Enum eCharakterPolozkyDph
     ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden
     <System.ComponentModel.Browsable(False)> KorekciaDoklad = 150
     <System.ComponentModel.Browsable(False)> VfpCmCelkom = 151
+    ' s18c: the VAT balance line 002's ShopUzavierkaDenna adds to the closing document (differences to its VAT totals); hidden
+    <Description("Vecná korekcia")> <System.ComponentModel.Browsable(False)> VecnaKorekcia = 152
 End Enum
 
 #End Region

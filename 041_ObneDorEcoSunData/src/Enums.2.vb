@@ -511,6 +511,8 @@ Public Enum eDruhPlatidla
     <System.ComponentModel.Browsable(False)> _0_BezPlatidla = 99
     ' s17g002pd: the other version's tender 002's TlacakPokladnicnyDoklad tests beside cash (HOT)
     <System.ComponentModel.Browsable(False)> Sklad = 92
+    ' s18c: the other version's bank-transfer tender 002's ShopUzavierkaDenna takes out of the data total before comparing with the printer
+    <Description("Prevod")> <System.ComponentModel.Browsable(False)> Prevod = 93
 End Enum
 
 Public Enum eEshopStavProduktu

@@ -50,6 +50,13 @@ Partial Public Class FiscalEcoSun
         <System.ComponentModel.Browsable(False)> eKasaVirtualna = 17
         ' s18c: the other version's newer ObneDor fiscal module (002 TlacakShopPrehladPredaja cancels QR payments through it); no driver of this kind in the build
         <System.ComponentModel.Browsable(False)> ObneDor_fw_fiskal_2_1_52_a_vyssi = 18
+        ' s18c: device kinds of the other version 002's daily closing (ShopUzavierkaDenna, ShopUzavierkaDennaForm) tests; hidden, next free values, no driver of these kinds in the build
+        <System.ComponentModel.Browsable(False)> JetCPP = 19
+        <System.ComponentModel.Browsable(False)> Elcom = 20
+        <System.ComponentModel.Browsable(False)> CassaS4 = 21
+        <System.ComponentModel.Browsable(False)> VirtualnaTlaciren_Debug = 22
+        <System.ComponentModel.Browsable(False)> FlexyCasPapier16_2 = 23
+        <System.ComponentModel.Browsable(False)> SFD_FP02HC = 24
     End Enum
 
     Public Enum eEmulatorRezim

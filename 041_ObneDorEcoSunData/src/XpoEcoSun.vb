@@ -1619,6 +1619,8 @@ Public Class tNastaveniaShopPocitac
         PodlaDU = 0
         <Description("Podľa typu dokladu"), DescriptionEN("By document type")>
         PodlaTypuDokladu = 1
+        ' s18c: the other version's numbering 002's ShopUzavierkaDenna tests (the delivery note takes the closing's number); hidden, next free value
+        <System.ComponentModel.Browsable(False)> ManualneCisloDURovnakeAkoDennaUzavierka = 2
     End Enum
 
     ''' <summary>

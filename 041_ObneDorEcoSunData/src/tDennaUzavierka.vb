@@ -22,6 +22,8 @@ Public Class tDennaUzavierka
     <System.ComponentModel.Description("Normálny")> Normalny
 
     <System.ComponentModel.Description("Neuzatvorené bločky")> NeuzatvoreneBlocky
+    ' s18c: the other version's repair run of 002's ShopUzavierkaDenna (its closed receipts are taken again); hidden, next free value
+    <System.ComponentModel.Browsable(False)> <System.ComponentModel.Description("Oprava bločkov")> OpravaBlokov = 2
   End Enum
   ''' <summary>
   ''' These are the group keys for the GroupField attributes below. Changing one regroups every

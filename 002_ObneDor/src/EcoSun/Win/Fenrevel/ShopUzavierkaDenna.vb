@@ -69,7 +69,7 @@ Public Class ShopUzavierkaDenna
     ''' Selects the receipts that go into the accounting document: header type other than paragon
     ''' and origin oasis. Both conditions are evaluated for every receipt.
     ''' </summary>
-    Private ReadOnly FuncZoznamBlockovDoOASIS As Func(Of tParagon, Boolean) = Function(x) x.TypHlavicky <> tParagon.eTypHlavicky.paragon And x.Povod = tParagon.ePovod.oasis
+    Private ReadOnly FuncZoznamBlockovDoOASIS As Func(Of tParagon, Boolean) = Function(x) x.TypHlavicky <> tParagon.eTypHlavicky.ParagonPokladna And x.Povod = tParagon.ePovod.oasis
 
     Private ReadOnly Property AWE As AplikaciaWinEcoSun
 
@@ -109,7 +109,7 @@ Public Class ShopUzavierkaDenna
         ZoznamBlocky = New List(Of tParagon)
         ZoznamZasuvka = New List(Of tZasuvka)
         FiscalInfoPredUzavierkou = New sFiscalTotal
-        FiscalInfoPredUzavierkou.ZasuvkaStav = New FiscalEcoSun.ZasuvkaStav(FiscalEcoSun.ZasuvkaStav.eTyp.GlobalnaZasuvka)
+        FiscalInfoPredUzavierkou.ZasuvkaStav = New FiscalEcoSun.ZasuvkaStav(FiscalEcoSun.ZasuvkaStav.eTyp.Celkovy)
 
     End Sub
 
@@ -464,7 +464,7 @@ L2:
 
         SpolFun.DebugPrint("Generovanie OASIS")
 
-        Dim Pokladna As tPokladna = Fiscal.VratPokladnu(Uow)
+        Dim Pokladna As tPokladna = Fiscal.VratPokladnu(Uow, False)
 
         'Kontrola: sú tam nejaké bločky?
         If ZoznamBlocky.Where(FuncZoznamBlockovDoOASIS).Count = 0 Then
@@ -533,8 +533,8 @@ L2:
             DokladOasisPolozkaFS = New tPolFS(Uow)
             DokladOasisPolozkaFS.SetDokladFenrevelShop(DokladOasisHlavicka)
 
-            If itm.Value.TypPolozky = tParagonPol.eTypPolozky.vratenka Then
-                DokladOasisPolozkaFS.CharakterPolozky = eCharakterPolozky.vratkaBoduPlnenia
+            If itm.Value.TypPolozky = tParagonPol.eTypPolozky.Vratenie Then
+                DokladOasisPolozkaFS.CharakterPolozky = eCharakterPolozky.VratenieTovaruShop
             End If
 
             DokladOasisPolozkaFS.SkladKarta = itm.Key.SkladKarta
@@ -785,17 +785,17 @@ L2:
                 ' with no item leaves it Nothing, and no correction is made for that type.
                 Select Case polozka.DphSadzba.TypDph
 
-                    Case eDphTyp.zakladna
+                    Case eDphTyp.Základná
                         OasisCelkomZakladna += polozka.SpoluDPH
                         OasisZakladZakladna += polozka.SpoluBezDPH
                         DphSadzbaZa = polozka.DphSadzba
 
-                    Case eDphTyp.znizena
+                    Case eDphTyp.Znížená
                         OasisCelkomZnizena += polozka.SpoluDPH
                         OasisZakladZnizena += polozka.SpoluBezDPH
                         DphSadzbaZn = polozka.DphSadzba
 
-                    Case eDphTyp.nulova
+                    Case eDphTyp.Nulová
                         OasisNulova += polozka.SpoluDPH
                         DphSadzbaNu = polozka.DphSadzba
 
@@ -865,7 +865,7 @@ L2:
         PolozkaFS = New tPolFS(Uow)
         PolozkaFS.SetDokladFenrevelShop(Hlavicka)
 
-        PolozkaFS.CharakterPolozky = eCharakterPolozky.VeceKorekcia
+        PolozkaFS.CharakterPolozky = eCharakterPolozky.KorekciaShop
 
         PolozkaFS.SkladKarta = KartaKorekcie58
         PolozkaFS.DphSadzba = DPH
@@ -1009,7 +1009,7 @@ L2:
 
         If ADE.SpolocneAppData.Moduly.Pu = True Then
 
-            Dim Pokladna As tPokladna = Fiscal.VratPokladnu(Uow)
+            Dim Pokladna As tPokladna = Fiscal.VratPokladnu(Uow, False)
 
             If Pokladna Is Nothing Then ChybyPridaj(ErrorType.Critical, "V parametroch nie je správne definovaná pokladňa pre dennú uzávierku!")
             If Pokladna?.VydajCiselnyRad Is Nothing Then ChybyPridaj(ErrorType.Critical, "V parametroch definovaná pokladňa nemá číselný rad pre výdaj!")
@@ -1102,7 +1102,7 @@ L2:
             ' same way.
             SumaShop = Math.Round(ZoznamBlocky.Sum(Function(x) x.Celkom), 2, MidpointRounding.AwayFromZero)
 
-            Dim PlatidlaShop = Fiscal.VratZoznamPlatidiel(ZoznamBlocky)
+            Dim PlatidlaShop = Fiscal.VratZoznamPlatidiel(ZoznamBlocky, False)
             SumaTotal = (From pdu In PlatidlaShop Where pdu.Key.Druh = eDruhPlatidla.Prevod Select pdu.Value).Sum
 
             ' Except for Elcom, payments of kind Prevod are taken out of the data total before
@@ -1135,12 +1135,12 @@ L2:
 
         End If
 
-        If ZoznamBlocky.Count = 0 Then ChybyPridaj(ErrorType.Warning, "Dáta denného predaja neobsahujú žiadne položky!", Zoznam.FixCriteria.LegacyToString)
+        If ZoznamBlocky.Count = 0 Then ChybyPridaj(ErrorType.Warning, "Dáta denného predaja neobsahujú žiadne položky!", Zoznam.Criteria.LegacyToString)
 
         ' Only payments of receipts going to the accounting document are checked for QR, and a QR
         ' payment needs a terminal number.
-        Dim PlatidlaPredaj As Dictionary(Of FiscalEcoSun.PlatidloDruhUcet, Decimal) = Fiscal.VratZoznamPlatidiel(ZoznamBlocky.Where(FuncZoznamBlockovDoOASIS).ToList)
-        If (From pl In PlatidlaPredaj Where pl.Key.Druh = eDruhPlatidla.Qr).Count > 0 Then    'Kontrola QR
+        Dim PlatidlaPredaj As Dictionary(Of FiscalEcoSun.PlatidloDruhUcet, Decimal) = Fiscal.VratZoznamPlatidiel(ZoznamBlocky.Where(FuncZoznamBlockovDoOASIS).ToList, False)
+        If (From pl In PlatidlaPredaj Where pl.Key.Druh = eDruhPlatidla.QrKod).Count > 0 Then    'Kontrola QR
             If Fiscal.FiskalPokladna.TerminalCislo.IsEmpty Then ChybyPridaj(ErrorType.Critical, "V číselníkoch, vo fiškálnej pokladni nie je zadané číslo platobného terminálu! (Modul SHOP -> V ľavom menu ""Číselníky"" -> Fiškálne pokladne -> Vyplniť kolónku číslo terminálu (zvyčajne ""1"") a reštartujte Ecosun)", "")
         End If
 
@@ -1181,7 +1181,7 @@ L2:
             FiscalInfoPredUzavierkou.Vybery = Convert.ToDecimal(Fiscal.TotalZaDenVyber)
         End If
 
-        FiscalInfoPredUzavierkou.ZasuvkaStav = Fiscal.ZasuvkaVratStav(Uow)
+        FiscalInfoPredUzavierkou.ZasuvkaStav = Fiscal.ZasuvkaVratStav(Uow, True)
 
         If Fiscal.TypFiscal = FiscalEcoSun.eTypFiscal.CassaS4 Then
             PoznamkaZZasuvky &= $"{Fiscal.BlockyRozpisDphDoPoznamkyTaxIS(ZoznamBlocky)}{vbNewLine}"
@@ -1223,8 +1223,8 @@ L2:
         End If
 
 
-        Dim termAxaDenna As Boolean = (ADE.Nastavenia.PocitacShop.TerminalAxaAutoUzavierka AndAlso ADE.Nastavenia.PocitacShop.TerminalTyp = FiscalEcoSun.eTypTerminal.AXA_8228)
-        Dim termSonetDenna As Boolean = (ADE.Nastavenia.PocitacShop.TerminalSonetEcr2AutoUzavierka AndAlso ADE.Nastavenia.PocitacShop.TerminalTyp = FiscalEcoSun.eTypTerminal.Sonet)
+        Dim termAxaDenna As Boolean = (ADE.Nastavenia.PocitacShop.TerminalAxaAutoUzavierka AndAlso ADE.Nastavenia.PocitacShop.TerminalTyp = FiscalEcoSun.eTypTerminal.AXA)
+        Dim termSonetDenna As Boolean = (ADE.Nastavenia.PocitacShop.TerminalSonetEcr2AutoUzavierka AndAlso ADE.Nastavenia.PocitacShop.TerminalTyp = FiscalEcoSun.eTypTerminal.SonetECR2)
 
         ' The terminal is closed only when auto closing is on for the configured terminal type.
         ' Its failures are warnings only.
@@ -1232,9 +1232,9 @@ L2:
 
             Select Case ADE.Nastavenia.PocitacShop.TerminalTyp
 
-                Case FiscalEcoSun.eTypTerminal.AXA_8228
+                Case FiscalEcoSun.eTypTerminal.AXA
                     Terminal = New PlatobnyTerminalAXA(ADE, ADE.Nastavenia.PocitacShop.TerminalAxaLanServer, ADE.Nastavenia.PocitacShop.TerminalAxaLanPort, ADE.Nastavenia.PocitacShop.TerminalAxaAplikaciaID, ADE.Nastavenia.PocitacShop.TerminalAxaPosID, ADE.Nastavenia.PocitacShop.TerminalAxaDebug)
-                Case FiscalEcoSun.eTypTerminal.Sonet
+                Case FiscalEcoSun.eTypTerminal.SonetECR2
                     Terminal = New PlatobnyTerminalSonet(ADE)
                 Case Else
                     Terminal = Nothing
@@ -1291,7 +1291,7 @@ L2:
 
         ' With non-cash recording on, the booked revenue includes non-cash payments.
         Suma = If(ADE.Nastavenia.GlobalShop.ZasuvkaEvidovatBezhotovost = True, pFiscalInfo.ZasuvkaStav.ZasuvkaSpolu, pFiscalInfo.ZasuvkaStav.ZasuvkaHotovost)
-        Zasuvka = Fiscal.VratZasuvkuNovu(Uow, tZasuvka.eZasuvkaPohyb.TrzbaZa, Suma)
+        Zasuvka = Fiscal.VratZasuvkuNovu(Uow, tZasuvka.eZasuvkaPohyb.DUTrzba, Suma)
         Zasuvka.Poznamka = $"Obrat v DU č. {pFiscalInfo.CisloDU}"
         Zasuvka.Stav = tZasuvka.eStav.uzatvorene
         Zasuvka.DatumUzatvorenia = Now
@@ -1339,7 +1339,7 @@ L2:
 
         ' A record with the signed amount is added only when the printer move succeeded.
         If Vyber Then
-            Zasuvka = Fiscal.VratZasuvkuNovu(Uow, tZasuvka.eZasuvkaPohyb.TrzbaVyber, HotovostCel)
+            Zasuvka = Fiscal.VratZasuvkuNovu(Uow, tZasuvka.eZasuvkaPohyb.DUVyberTrzba, HotovostCel)
             Zasuvka.Poznamka = $"Výber tržieb po DU č. {pFiscalInfo.CisloDU}"
             Zasuvka.Stav = tZasuvka.eStav.uzatvorene
             Zasuvka.DatumUzatvorenia = Now
@@ -1364,7 +1364,7 @@ L2:
         End Select
 
         If Vyber Then
-            Zasuvka = Fiscal.VratZasuvkuNovu(Uow, tZasuvka.eZasuvkaPohyb.Prevod_na_PZ, HotovostR)
+            Zasuvka = Fiscal.VratZasuvkuNovu(Uow, tZasuvka.eZasuvkaPohyb.DUVyberVklady, HotovostR)
             Zasuvka.Poznamka = $"Výber zostatku po DU č. {pFiscalInfo.CisloDU}"
             Zasuvka.Stav = tZasuvka.eStav.uzatvorene
             Zasuvka.DatumUzatvorenia = Now
@@ -1391,7 +1391,7 @@ L2:
             End Select
 
             If Vyber Then
-                Zasuvka = Fiscal.VratZasuvkuNovu(Uow, tZasuvka.eZasuvkaPohyb.VyberBezhotovostnych, BezhotovostCel)
+                Zasuvka = Fiscal.VratZasuvkuNovu(Uow, tZasuvka.eZasuvkaPohyb.DUVyberTrzbaBezhotovost, BezhotovostCel)
                 Zasuvka.Poznamka = $"Výber bezhotovosti po DU č. {pFiscalInfo.CisloDU}"
                 Zasuvka.Stav = tZasuvka.eStav.uzatvorene
                 Zasuvka.DatumUzatvorenia = Now
@@ -1572,7 +1572,7 @@ L2:
         Platba.Ciastka = -1 * pCiastka
         Platba.Ciastka5c = Platba.Ciastka
         Platba.Platidlo = Fiscal.VratPlatidloCentoveVyrovnanie(pParagon.Uow)
-        Platba.DruhPlatby = tPlatba.eDruhPlatby.Hotovostna
+        Platba.DruhPlatby = tPlatba.eDruhPlatby.Normalna
 
         pParagon.Platby.Add(Platba)
         pParagon.ServisnaSprava = $"CV = {Platba.Ciastka:n2}"

@@ -93,7 +93,7 @@ Public Class uPanelGridShopDennaUzavierka
         Me.BarSubItemRemote.Visibility = If(Me.ADE.AktualneSDatoveProstredie.JeRemote, DevExpress.XtraBars.BarItemVisibility.Always, DevExpress.XtraBars.BarItemVisibility.Never)
 
         ' The terminal subtotal is offered only when a payment terminal type is set.
-        Me.BarButtonItemPlatobnyTerminalMedzisucet.Visibility = If(Me.ADE.Nastavenia.PocitacShop.TerminalTyp <> FiscalEcoSun.eTypTerminal.Ziadny, DevExpress.XtraBars.BarItemVisibility.Always, DevExpress.XtraBars.BarItemVisibility.Never)
+        Me.BarButtonItemPlatobnyTerminalMedzisucet.Visibility = If(Me.ADE.Nastavenia.PocitacShop.TerminalTyp <> FiscalEcoSun.eTypTerminal.Nedefinovany, DevExpress.XtraBars.BarItemVisibility.Always, DevExpress.XtraBars.BarItemVisibility.Never)
 
         ' Removed again in the Disposed handler.
         AddHandler Me.BarEditItemBlockyDKPFilter.EditValueChanged, AddressOf BarEditItemBlockyDKPFilter_EditValueChanged
@@ -163,7 +163,7 @@ Public Class uPanelGridShopDennaUzavierka
             If Not FiscalInicializacia(False) Then nespusti = True : Exit Sub
             If Not VratJeMoznaDennaUzavierka() Then nespusti = True : Exit Sub
 
-            tmpShopDennaUzavierka = New ShopUzavierkaDenna(Me.AWE, Me.ParentForm, tDennaUzavierka.eRezim.Uzavierka)
+            tmpShopDennaUzavierka = New ShopUzavierkaDenna(Me.AWE, Me.ParentForm, tDennaUzavierka.eRezim.Normalny)
             tmpShopDennaUzavierka.UzavierkaStart(Nothing)
 
             ' A second closing for unclosed documents runs only if the main closing produced an
@@ -173,7 +173,7 @@ Public Class uPanelGridShopDennaUzavierka
                Me.ADE.Nastavenia.PocitacShop.UzavierkaDennaPonechatNeuzatvorene AndAlso
                Not Fiscal.VratTypDokladuNeuzatvorene(Me.Uow) Is Nothing Then
 
-                tmpShopDennaUzavierkaNeuzatvorene = New ShopUzavierkaDenna(Me.AWE, Me.ParentForm, tDennaUzavierka.eRezim.UzavierkaNeuzatvorene)
+                tmpShopDennaUzavierkaNeuzatvorene = New ShopUzavierkaDenna(Me.AWE, Me.ParentForm, tDennaUzavierka.eRezim.NeuzatvoreneBlocky)
                 tmpShopDennaUzavierkaNeuzatvorene.UzavierkaStart(tmpShopDennaUzavierka)
 
             End If
@@ -266,7 +266,7 @@ Public Class uPanelGridShopDennaUzavierka
 
         If Not FiscalInicializacia(False) Then Exit Sub
 
-        tmpShopDennaUzavierka = New ShopUzavierkaDenna(Me.AWE, Me.ParentForm, tDennaUzavierka.eRezim.Uzavierka)
+        tmpShopDennaUzavierka = New ShopUzavierkaDenna(Me.AWE, Me.ParentForm, tDennaUzavierka.eRezim.Normalny)
         tmpShopDennaUzavierka.KontrolaStart(tmpDennaUzavierka.CisloUzavierky)
 
     End Sub
@@ -280,7 +280,7 @@ Public Class uPanelGridShopDennaUzavierka
 
         If Not FiscalInicializacia(False) Then Exit Sub
 
-        tmpShopDennaUzavierka = New ShopUzavierkaDenna(Me.AWE, Me.ParentForm, tDennaUzavierka.eRezim.Uzavierka)
+        tmpShopDennaUzavierka = New ShopUzavierkaDenna(Me.AWE, Me.ParentForm, tDennaUzavierka.eRezim.Normalny)
         tmpShopDennaUzavierka.OpravaStart(tmpDennaUzavierka.Oid)
 
     End Sub
