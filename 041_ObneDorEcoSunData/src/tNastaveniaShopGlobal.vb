@@ -726,10 +726,6 @@ Public Class tNastaveniaShopGlobal
         <Description("Systémový balík")>
         <DescriptionEN("System package")>
         SystemBalik = 3
-
-        ' s18c: the other version's drawer choices 002's ShopUzavierkaDenna handles at closing; hidden, next free values
-        <System.ComponentModel.Browsable(False)> NulujReal = 4
-        <System.ComponentModel.Browsable(False)> Nekontroluj = 5
     End Enum
 
     ''' <summary>

@@ -1181,7 +1181,7 @@ L2:
             FiscalInfoPredUzavierkou.Vybery = Convert.ToDecimal(Fiscal.TotalZaDenVyber)
         End If
 
-        FiscalInfoPredUzavierkou.ZasuvkaStav = Fiscal.ZasuvkaVratStav(Uow, True)
+        FiscalInfoPredUzavierkou.ZasuvkaStav = Fiscal.ZasuvkaVratStav(Uow, False)
 
         If Fiscal.TypFiscal = FiscalEcoSun.eTypFiscal.CassaS4 Then
             PoznamkaZZasuvky &= $"{Fiscal.BlockyRozpisDphDoPoznamkyTaxIS(ZoznamBlocky)}{vbNewLine}"
@@ -1277,9 +1277,9 @@ L2:
 
         'Odvádzanie zostatku do nulovej hodnoty
         Select Case ADE.Nastavenia.GlobalShop.ZasuvkaAutomatickyVyber
-            Case tNastaveniaShopGlobal.eZasuvkaAutoVyber.NulujReal
+            Case tNastaveniaShopGlobal.eZasuvkaAutoVyber.VyberatCeluTrzbu
                 UzatvorenieFiskal_PenaznaZasuvka_VyberDennejTrzbyDoNuly(pFiscalInfo)
-            Case tNastaveniaShopGlobal.eZasuvkaAutoVyber.Nekontroluj
+            Case tNastaveniaShopGlobal.eZasuvkaAutoVyber.Nevyberat
         End Select
 
     End Sub
