@@ -598,6 +598,8 @@ Public Enum eCenoveHladiny
     <Browsable(False)> <Description("Cena shop")> Oasis_CenaShop = 74
     <Browsable(False)> <Description("Cena")> Cena = 75
     <Browsable(False)> <Description("Základná bez DPH")> Zakladna_bez_DPH_nepouziva_sa = 76
+    ' s18c: the internal level 002 EditShopZakaznickaKartaTyp always removes from a card type's price choices
+    <Browsable(False)> <Description("Interná")> Interna = 74
 End Enum
 
 Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu
@@ -658,6 +660,8 @@ Public Enum eCharakterPolozkyDph
     ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden
     <System.ComponentModel.Browsable(False)> KorekciaDoklad = 150
     <System.ComponentModel.Browsable(False)> VfpCmCelkom = 151
+    ' s18c: the VAT balance line 002's ShopUzavierkaDenna adds to the closing document (differences to its VAT totals); hidden
+    <Description("Vecná korekcia")> <System.ComponentModel.Browsable(False)> VecnaKorekcia = 152
 End Enum
 
 #End Region
