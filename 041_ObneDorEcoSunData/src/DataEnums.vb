@@ -599,7 +599,7 @@ Public Enum eCenoveHladiny
     <Browsable(False)> <Description("Cena")> Cena = 75
     <Browsable(False)> <Description("Základná bez DPH")> Zakladna_bez_DPH_nepouziva_sa = 76
     ' s18c: the internal level 002 EditShopZakaznickaKartaTyp always removes from a card type's price choices
-    <Browsable(False)> <Description("Interná")> Interna = 74
+    <Browsable(False)> <Description("Interná")> Interna = 77
 End Enum
 
 Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu

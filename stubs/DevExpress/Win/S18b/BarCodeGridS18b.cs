@@ -1,13 +1,5 @@
-// Stands in for two members 002's delivery/packing windows and the master's desk call (s18 b):
-// BarCodeControl.StyleController (designer code hands it the layout control; kept as set) and
-// ColumnView.GetListSourceRow (the object at an index of the grid's data source, as the grid lists it).
-namespace DevExpress.XtraEditors
-{
-    public partial class BarCodeControl
-    {
-        public IStyleController StyleController { get; set; }
-    }
-}
+// Stands in for a member 002's delivery/packing windows call (s18 b): ColumnView.GetListSourceRow (the object at an
+// index of the grid's data source, as the grid lists it).
 namespace DevExpress.XtraGrid.Views.Base
 {
     public partial class ColumnView
