@@ -20,7 +20,8 @@ Public Enum TorteVanStavCyklu
     Ukonceny
 
     ''' <summary>
-    ''' Written from its caller (TorteVanVypocet): the cycle runs without printing labels.
+    ''' The name TorteVanVypocet.MozeTlacit tests: the running cycle whose notes the print worker (002 TorteVanTlac) picks
+    ''' (it selects Aktivny cycles of the working day, then asks MozeTlacit).
     ''' </summary>
-    Bez_tlace
+    Bez_tlace = Aktivny
 End Enum
