@@ -284,6 +284,7 @@ Public Enum eCharakterKarty
     Obal = 10                    'IN ua_base.DIS__CharakterKarty 
     Komis = 20                   'IN ua_base.DIS__CharakterKarty 
     Neskladová = 30              'IN ua_base.DIS__CharakterKarty 
+    <System.ComponentModel.Browsable(False)> NeskladovaPolozka = Neskladová ' s18f: 002 ImportIneXMLOberon (other version's name)
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> JCD = 40
     <System.ComponentModel.Browsable(False)> Sluzba = 41

@@ -221,6 +221,7 @@ Public Enum eFormaUhrady
     ''' number in both enums.
     ''' </summary>
     <Description("Prevodný príkaz")> PP
+    <Browsable(False)> PrevodnyPrikaz = PP ' s18f: 002 ImportIneXstationWelvaTor (other version's name)
     <Description("Hotovosť")> HOT = 10
     <Description("Dobierka")> DOB = 20
     <Description("Interný doklad")> ID = 30

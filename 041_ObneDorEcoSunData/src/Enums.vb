@@ -437,6 +437,13 @@ Public Enum EnumPravnySubjekt
     <ComponentModel.Description("Organizačná zložka")> <ObneDor.Fw.Data.DescriptionEN("Organization branch")> Organizačná_zložka = 4
     <ComponentModel.Description("Zahraničný zamestnávateľ")> <ObneDor.Fw.Data.DescriptionEN("Foreign employer")> Zahraničný_zamestnávateľ = 5
     <ComponentModel.Description("Nezaradený")> <ObneDor.Fw.Data.DescriptionEN("Omited")> Nezaradený = 100
+    ' s18f: other-version names 002's XML imports (ABRA, QUALENIA, XstationWelvaTor) use; hidden, each the same-meaning member
+    <System.ComponentModel.Browsable(False)> Neurceny = Nezaradený
+    <System.ComponentModel.Browsable(False)> Ine = Nezaradený
+    <System.ComponentModel.Browsable(False)> Ziadny = _Nik
+    <System.ComponentModel.Browsable(False)> Firma = Právnický
+    <System.ComponentModel.Browsable(False)> Fyzicka = Fyzický
+    <System.ComponentModel.Browsable(False)> Podnikatel = FO_Zivnostnik
     ' g012d: the third kind of 012 ImportIneXml_LorvezoPok's Fyz_Osoba code (30)
     LOSP = 6
     ' s13g021d: 021 WebObchodVFP's partner code "O" (a foreign partner)

@@ -954,6 +954,7 @@ Public Enum eTypCisla
     <ObneDor.Fw.Data.DescriptionEn("Other")>
     Ine
     <System.ComponentModel.Browsable(False)> Telefon = Telefón ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Email = Mail ' s18f: 002 ImportIneXml_ABRA / ImportIneXml_QUALENIA (other version's name)
 End Enum
 
 ''' <summary>
@@ -1232,6 +1233,7 @@ Public Enum eTypKarty
     Obal = 10
     Komis = 20
     Neskladová = 30
+    <System.ComponentModel.Browsable(False)> Neskladova = Neskladová ' s18f: 002 ImportIneXstationWelvaTor (other version's name)
     Sada = 31
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> RegistrovanyTovar = 40

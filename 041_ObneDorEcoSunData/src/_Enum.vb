@@ -141,6 +141,7 @@ End Enum
 ''' </summary>
 Public Enum ePoklPohyb
 	<ObneDor.Fw.Data.OrderByValue(1)> Príjem = 0
+	<System.ComponentModel.Browsable(False)> Prijem = Príjem ' s18f: 002 ImportIneXstationWelvaTor (other version's name)
 	<ObneDor.Fw.Data.OrderByValue(2)> Výdaj = 1
 	<ObneDor.Fw.Data.OrderByValue(0)> Nič = 9
 	' Names another version of the program uses (014 r5f callers).

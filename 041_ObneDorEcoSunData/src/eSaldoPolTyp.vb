@@ -4,6 +4,7 @@
 Public Enum eSaldoPolTyp
     Žiadny
     Úhrada
+    <System.ComponentModel.Browsable(False)> Uhrada = Úhrada ' s18f: 002 ImportIneXstationWelvaTor (other version's name)
     Predpis
     ' Names another version of the program uses (014 r5f callers).
     ZapisZoNorritec = 3

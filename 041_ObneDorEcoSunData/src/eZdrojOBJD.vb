@@ -57,6 +57,10 @@ Public Enum eZdrojOBJD
 
     <ComponentModel.Description("Helios API")>
     HeliosApi = 170 '  2025-07-15 zmena
+    ' s18f: names of the other version 002's XML imports (Oberon, ABRA, QUALENIA) use; hidden, each the same source
+    <System.ComponentModel.Browsable(False)> OberonImport = Oberon
+    <System.ComponentModel.Browsable(False)> ABRAobjednavk = ABRA
+    <System.ComponentModel.Browsable(False)> e100_IneXML = QUALENIA
 
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> ImportCSVJ_30 = 180

@@ -250,19 +250,19 @@ Public Class ImportIneXml_ABRA
                     ' warehouse: catalogue number with the order's organization as main supplier,
                     ' catalogue number alone, catalogue Cislo, EAN, and finally the placeholder
                     ' card whose catalogue Cislo is ".".
-                    lKarta = Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.KatalogoveCislo)} = ? And ({NameOf(tKarta.Sklad)}.{NameOf(tSklad.Cislo)} = ?  And {NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.HlavnyDodavatel)} = ?)", Riadok.Commodity.SupplierCode, lSklad.Cislo, lobjedod.Organizacia))
+                    lKarta = Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.KatalogoveCislo)} = ? And ({NameOf(tKarta.Sklad)}.{NameOf(tSklad.Cislo)} = ?  And {NameOf(tKarta.Katalog)}.{NameOf(tKatalog.HlavnyDodavatel)} = ?)", Riadok.Commodity.SupplierCode, lSklad.Cislo, lobjedod.Organizacia))
                     If lKarta Is Nothing Then
-                        lKarta = Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.KatalogoveCislo)} = ? And ({NameOf(tKarta.Sklad)}.{NameOf(tSklad.Cislo)} = ?)", Riadok.Commodity.SupplierCode, lSklad.Cislo))
+                        lKarta = Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.KatalogoveCislo)} = ? And ({NameOf(tKarta.Sklad)}.{NameOf(tSklad.Cislo)} = ?)", Riadok.Commodity.SupplierCode, lSklad.Cislo))
                     End If
                     If lKarta Is Nothing Then
-                        lKarta = Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.Cislo)} = ? And ({NameOf(tKarta.Sklad)}.{NameOf(tSklad.Cislo)} = ?)", Riadok.Commodity.SupplierCode, lSklad.Cislo))
+                        lKarta = Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Cislo)} = ? And ({NameOf(tKarta.Sklad)}.{NameOf(tSklad.Cislo)} = ?)", Riadok.Commodity.SupplierCode, lSklad.Cislo))
                     End If
 
                     If lKarta Is Nothing Then
-                        lKarta = Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.EAN)} = ? And ({NameOf(tKarta.Sklad)}.{NameOf(tSklad.Cislo)} = ?)", Riadok.Commodity.EAN, lSklad.Cislo))
+                        lKarta = Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"{NameOf(tKarta.Katalog)}.{NameOf(tKatalog.EAN)} = ? And ({NameOf(tKarta.Sklad)}.{NameOf(tSklad.Cislo)} = ?)", Riadok.Commodity.EAN, lSklad.Cislo))
                     End If
                     If lKarta Is Nothing Then
-                        lKarta = Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"({NameOf(tKarta.Sklad)}.{NameOf(tSklad.Cislo)} = ?) And ({NameOf(tKarta.Katalog)}.{NameOf(tKarta.Katalog.Cislo)} = ?)", lSklad.Cislo, "."))
+                        lKarta = Uow.FindObject(Of tKarta)(CriteriaOperator.Parse($"({NameOf(tKarta.Sklad)}.{NameOf(tSklad.Cislo)} = ?) And ({NameOf(tKarta.Katalog)}.{NameOf(tKatalog.Cislo)} = ?)", lSklad.Cislo, "."))
                         If lKarta Is Nothing Then
                             ' With no placeholder card the row is skipped without a message, and
                             ' the order is still saved.
