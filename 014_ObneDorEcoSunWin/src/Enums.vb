@@ -25,6 +25,7 @@ Public Enum eTlacCezKlaves
     Klaves = 1
     AltPlusKlaves = 2
     Ziadny = 3
+    <System.ComponentModel.Browsable(False)> Dopyt = 40 ' s18f: 002 ImportIneXmlMelneRio prints its document so (other version's name; a value of its own)
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> Ctrl = 10
     <System.ComponentModel.Browsable(False)> Shift = 11

@@ -222,6 +222,9 @@ Public Enum eFormaUhrady
     ''' </summary>
     <Description("Prevodný príkaz")> PP
     <Browsable(False)> PrevodnyPrikaz = PP ' s18f: 002 ImportIneXstationWelvaTor (other version's name)
+    <Browsable(False)> Bankovy_prevod = PP ' s18f: 002 ImportIneXml_ISPadmin (other version's names; Postova_poukazka as in ExportToXmlPohoda)
+    <Browsable(False)> Postova_poukazka = eSlozenka
+    <Browsable(False)> ine = Iná
     <Description("Hotovosť")> HOT = 10
     <Description("Dobierka")> DOB = 20
     <Description("Interný doklad")> ID = 30

@@ -444,6 +444,10 @@ Public Enum EnumPravnySubjekt
     <System.ComponentModel.Browsable(False)> Firma = Právnický
     <System.ComponentModel.Browsable(False)> Fyzicka = Fyzický
     <System.ComponentModel.Browsable(False)> Podnikatel = FO_Zivnostnik
+    <System.ComponentModel.Browsable(False)> PravnickaOsoba = Právnický
+    <System.ComponentModel.Browsable(False)> Pravnicka = Právnický
+    <System.ComponentModel.Browsable(False)> PO = Právnický
+    <System.ComponentModel.Browsable(False)> Fyzicka_Ziva = FO_Zivnostnik
     ' g012d: the third kind of 012 ImportIneXml_LorvezoPok's Fyz_Osoba code (30)
     LOSP = 6
     ' s13g021d: 021 WebObchodVFP's partner code "O" (a foreign partner)
@@ -616,6 +620,7 @@ Public Enum EnumTypPartnera
     ''' </summary>
     <ObneDor.Fw.Data.DescriptionEN("Supplier")> <System.ComponentModel.Description("Dodávateľ")> Dodavatel = 0
     <ObneDor.Fw.Data.DescriptionEN("Purchaser")> <System.ComponentModel.Description("Odberateľ")> Odberatel = 1
+    <System.ComponentModel.Browsable(False)> Firma = Odberatel ' s18f: 002 ImportIneXml_ISPadmin's invoiced client (other version's name)
     <ObneDor.Fw.Data.DescriptionEN("Common")> <System.ComponentModel.Description("Spolu")> Spolu = 2
     ''' <summary>
     ''' Nezaradený at 100 has only an English description, unlike the members above it.

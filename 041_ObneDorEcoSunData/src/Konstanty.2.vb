@@ -1234,6 +1234,9 @@ Public Enum eTypKarty
     Komis = 20
     Neskladová = 30
     <System.ComponentModel.Browsable(False)> Neskladova = Neskladová ' s18f: 002 ImportIneXstationWelvaTor (other version's name)
+    <System.ComponentModel.Browsable(False)> Skladova = Tovar ' s18f: 002 ImportIneXmlMelneRio, ImportIneXml_ISPadmin, ImportIneXml_OrionOD (other version's names)
+    <System.ComponentModel.Browsable(False)> Sklad = Tovar
+    <System.ComponentModel.Browsable(False)> MaterialOv = Materiál
     Sada = 31
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> RegistrovanyTovar = 40

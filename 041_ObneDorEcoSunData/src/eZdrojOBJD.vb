@@ -61,6 +61,7 @@ Public Enum eZdrojOBJD
     <System.ComponentModel.Browsable(False)> OberonImport = Oberon
     <System.ComponentModel.Browsable(False)> ABRAobjednavk = ABRA
     <System.ComponentModel.Browsable(False)> e100_IneXML = QUALENIA
+    <System.ComponentModel.Browsable(False)> IneXML = TELRITIA ' ImportIneXML_TELRITIA marks its orders so
 
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> ImportCSVJ_30 = 180

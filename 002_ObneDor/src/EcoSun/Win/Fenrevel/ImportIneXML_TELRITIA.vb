@@ -226,7 +226,7 @@ Public Class ImportIneXML_TELRITIA
                 }
 
             ' Deserializacia pomocou XmlReader
-            Using xmlReader = XmlReader.Create(streamReader, xmlSettings)
+            Using xmlReader As XmlReader = XmlReader.Create(streamReader, xmlSettings)
                 lorders = TryCast(xmlSerializer.Deserialize(xmlReader), Objednavky)
             End Using
         End Using

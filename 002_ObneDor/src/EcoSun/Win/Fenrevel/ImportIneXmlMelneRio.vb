@@ -560,79 +560,79 @@ Public Class ImportIneXmlMelneRio
                             DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "219-CZ"))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "CZ"))
                         Case "Rakúsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "AT", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "AT", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "AT"))
                         Case "Maďarsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "HU", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "HU", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "HU"))
                         Case "Poľsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "PL", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "PL", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "PL"))
                         Case "Dánsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "DK", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "DK", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "DK"))
                         Case "Holandsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "NL", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "NL", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "NL"))
                         Case "Belgicko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "BE", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "BE", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "BE"))
                         Case "Švédsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "SE", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "SE", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "SE"))
                         Case "Fínsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "FI", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "FI", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "FI"))
                         Case "Nemecko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "DE", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "DE", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "DE"))
                         Case "Luxembursko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "LU", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "LU", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "LU"))
                         Case "Írsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "IE", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "IE", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "IE"))
                         Case "Bulharsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "BG", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "BG", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "BG"))
                         Case "Cyprus"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "CY", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "CY", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "CY"))
                         Case "Estónsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "EE", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "EE", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "EE"))
                         Case "Francúzsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "FR", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "FR", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "FR"))
                         Case "Grécko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "GR", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "GR", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "GR"))
                         Case "Španielsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "ES", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "ES", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "ES"))
                         Case "Chorvátsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "HR", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "HR", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "HR"))
                         Case "Taliansko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "IT", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "IT", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "IT"))
                         Case "Litva"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "LT", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "LT", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "LT"))
                         Case "Lotyšsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "LV", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "LV", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "LV"))
                         Case "Malta"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "MT", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "MT", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "MT"))
                         Case "Portugalsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "PT", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "PT", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "PT"))
                         Case "Rumunsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "RO", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "RO", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "RO"))
                         Case "Slovinsko"
-                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tDokladTyp.Stat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "SI", 219))
+                            DoklTypNemecko = luow.FindObject(Of EcoSun.Data.tDokladTyp)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladTyp.Stat)}.{NameOf(EcoSun.Data.tStat.Skratka2)} = ? And {NameOf(EcoSun.Data.tDokladTyp.Kod)} = ?", "SI", 219))
                             okres = luow.FindObject(Of EcoSun.Data.tStat)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tStat.Skratka2)} = ?", "SI"))
 
                     End Select
@@ -749,15 +749,15 @@ Public Class ImportIneXmlMelneRio
                         ' Cards are looked up as follows: the catalog number in the warehouse,
                         ' then catalog "." in the warehouse, then catalog "." in warehouse "00".
                         ' If all three miss, the item has no card and takes no rate from it.
-                        karta = luow.FindObject(Of EcoSun.Data.tKarta)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tKarta.Katalog)}.{NameOf(EcoSun.Data.tKarta.Katalog.Cislo)} = ? And ({NameOf(EcoSun.Data.tKarta.Sklad)}.{NameOf(EcoSun.Data.tKarta.Sklad.Cislo)} = ?)", ean, CMAT))
+                        karta = luow.FindObject(Of EcoSun.Data.tKarta)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tKarta.Katalog)}.{NameOf(EcoSun.Data.tKatalog.Cislo)} = ? And ({NameOf(EcoSun.Data.tKarta.Sklad)}.{NameOf(EcoSun.Data.tSklad.Cislo)} = ?)", ean, CMAT))
 
                         If karta Is Nothing Then
-                            karta = luow.FindObject(Of EcoSun.Data.tKarta)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tKarta.Katalog)}.{NameOf(EcoSun.Data.tKarta.Katalog.Cislo)} = ? And ({NameOf(EcoSun.Data.tKarta.Sklad)}.{NameOf(EcoSun.Data.tKarta.Sklad.Cislo)} = ?)", ".", CMAT))
+                            karta = luow.FindObject(Of EcoSun.Data.tKarta)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tKarta.Katalog)}.{NameOf(EcoSun.Data.tKatalog.Cislo)} = ? And ({NameOf(EcoSun.Data.tKarta.Sklad)}.{NameOf(EcoSun.Data.tSklad.Cislo)} = ?)", ".", CMAT))
 
                         End If
 
                         If karta Is Nothing Then
-                            karta = luow.FindObject(Of EcoSun.Data.tKarta)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tKarta.Katalog)}.{NameOf(EcoSun.Data.tKarta.Katalog.Cislo)} = ? And ({NameOf(EcoSun.Data.tKarta.Sklad)}.{NameOf(EcoSun.Data.tKarta.Sklad.Cislo)} = ?)", ".", "00"))
+                            karta = luow.FindObject(Of EcoSun.Data.tKarta)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tKarta.Katalog)}.{NameOf(EcoSun.Data.tKatalog.Cislo)} = ? And ({NameOf(EcoSun.Data.tKarta.Sklad)}.{NameOf(EcoSun.Data.tSklad.Cislo)} = ?)", ".", "00"))
 
                         End If
 
@@ -1086,7 +1086,7 @@ Public Class ImportIneXmlMelneRio
         ' Kontrola, ze neexistuje predtym
 
         Dim vOsobaUzivatel As Fw.Data.tUzivatel = AplikaciaData.AktualnyUzivatelFromUnit(Uow)
-        Dim uzivatel As String = vOsobaUzivatel.Login
+        Dim uzivatel As String = vOsobaUzivatel.LoginMeno
 
         Dim doklad As EcoSun.Data.tDokladVE = Uow.FindObject(Of EcoSun.Data.tDokladVE)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tDokladVE.CisloFa)}= ? ", CInt(ria.Substring(0, 8))))
         If doklad IsNot Nothing Then
@@ -1191,7 +1191,7 @@ Public Class ImportIneXmlMelneRio
         lpf = New EcoSun.Data.tPolFS(uow)
         lpf.SetDokladFenrevel(pOasisHlavicka)
 
-        lKarta = uow.FindObject(Of EcoSun.Data.tKarta)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tKarta.Katalog)}.{NameOf(EcoSun.Data.tKarta.Katalog.Cislo)} = ? And ({NameOf(EcoSun.Data.tKarta.Sklad)}.{NameOf(EcoSun.Data.tKarta.Sklad.Cislo)} = ?)", lNaz, SKL.Cislo))
+        lKarta = uow.FindObject(Of EcoSun.Data.tKarta)(Fw.Data.CriteriaOperatorSun.Parse($"{NameOf(EcoSun.Data.tKarta.Katalog)}.{NameOf(EcoSun.Data.tKatalog.Cislo)} = ? And ({NameOf(EcoSun.Data.tKarta.Sklad)}.{NameOf(EcoSun.Data.tSklad.Cislo)} = ?)", lNaz, SKL.Cislo))
         If lKarta Is Nothing Then
             lKarta = ZalozKartu(pRiadok, uow, lNaz, SKL)
 

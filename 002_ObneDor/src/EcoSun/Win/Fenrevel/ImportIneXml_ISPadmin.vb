@@ -911,7 +911,7 @@ Public Class ImportIneXml_ISPadmin
 
 
         Dim newOrg As tOrganizacia
-        newOrg = Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse(String.Format("{0}= ? ", NameOf(tOrganizaciaBase.DIC)), ria.Substring(138, 15)))
+        newOrg = Uow.FindObject(Of tOrganizacia)(CriteriaOperator.Parse(String.Format("{0}= ? ", NameOf(tOrganizacia.DIC)), ria.Substring(138, 15)))
 
         Dim adresa As tAdresa
 

@@ -1094,7 +1094,7 @@ Public Class ImportIneXml_OrionOD
         End If
         lDokl.Typ = lTypDok
 
-        lDokl.Fiscal = True
+        lDokl.FA = True
         lDokl.DL = False
 
         Return lDokl
