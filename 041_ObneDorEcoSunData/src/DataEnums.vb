@@ -285,6 +285,8 @@ Public Enum eCharakterKarty
     Komis = 20                   'IN ua_base.DIS__CharakterKarty 
     Neskladová = 30              'IN ua_base.DIS__CharakterKarty 
     <System.ComponentModel.Browsable(False)> NeskladovaPolozka = Neskladová ' s18f: 002 ImportIneXMLOberon (other version's name)
+    <System.ComponentModel.Browsable(False)> Neskladova = Neskladová ' s18f: 002 ImportIneXml_IsdocFD (other version's names)
+    <System.ComponentModel.Browsable(False)> Skladova = Skladová
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> JCD = 40
     <System.ComponentModel.Browsable(False)> Sluzba = 41

@@ -18,6 +18,7 @@ Public Enum eFunkciaMJ
     ''' </summary>
     Krát = 1
     Deleno = -1
+    <System.ComponentModel.Browsable(False)> Nasobok = Krát ' s18f: 002 ImportIneXml_IsdocFD (other version's name)
     ' s17g021f: names of the other version 021's VFP import (ImportVfpFENREVEL) uses; hidden: an unset function
     <System.ComponentModel.Browsable(False)> Nedefinovana = 0
 End Enum
@@ -225,6 +226,12 @@ Public Enum eFormaUhrady
     <Browsable(False)> Bankovy_prevod = PP ' s18f: 002 ImportIneXml_ISPadmin (other version's names; Postova_poukazka as in ExportToXmlPohoda)
     <Browsable(False)> Postova_poukazka = eSlozenka
     <Browsable(False)> ine = Iná
+    ' s18f: the other version's names 002's ImportIneXml_LorvezoFa gives the Zp_Platby codes (P, B, other: undetermined)
+    <Browsable(False)> Prevodom = PP
+    <Browsable(False)> _10_Karta = PlatobnaKarta
+    <Browsable(False)> _0_Hotovost = HOT
+    <Browsable(False)> _99_Neurcena = Nedefinovane
+    <Browsable(False)> ZUcXMLFile = Nedefinovane
     <Description("Hotovosť")> HOT = 10
     <Description("Dobierka")> DOB = 20
     <Description("Interný doklad")> ID = 30
@@ -427,6 +434,14 @@ Public Enum eIsDocKarta
     SecondarySellersItemIdentification
     TertiarySellersItemIdentification
     BuyersItemIdentification
+    ' s18f: the other version's names 002's ImportIneXml_IsdocFD reads the organisation's setting by; hidden, each the same identifier
+    <System.ComponentModel.Browsable(False)> KatalogoveCislo = CatalogueItemIdentification
+    <System.ComponentModel.Browsable(False)> Dodavatel = CatalogueItemIdentification
+    <System.ComponentModel.Browsable(False)> Predajca = SellersItemIdentification
+    <System.ComponentModel.Browsable(False)> Predajca2 = SecondarySellersItemIdentification
+    <System.ComponentModel.Browsable(False)> Predajca3 = TertiarySellersItemIdentification
+    <System.ComponentModel.Browsable(False)> Kupujuci = BuyersItemIdentification
+    <System.ComponentModel.Browsable(False)> Ziadne = Prednastavené
 End Enum
 
 Public Enum eIsDocHladanie
@@ -437,6 +452,11 @@ Public Enum eIsDocHladanie
     KatalogoveCisloKartyPlusDodavatel
     KatalogoveCislo
     CisloKarty
+    ' s18f: the other version's names 002's ImportIneXml_IsdocFD searches by; hidden, each the same search
+    <System.ComponentModel.Browsable(False)> KatalogoveCisloPlusDodavatel = KatalogoveCisloKartyPlusDodavatel
+    <System.ComponentModel.Browsable(False)> Dodavatel = KatalogoveCisloKartyPlusDodavatel
+    <System.ComponentModel.Browsable(False)> Katalog = KatalogoveCislo
+    <System.ComponentModel.Browsable(False)> KartaPrisloTakuDodavatela = CisloKarty
 End Enum
 
 Public Enum eHladinaDPH

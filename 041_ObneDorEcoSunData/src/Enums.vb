@@ -448,6 +448,11 @@ Public Enum EnumPravnySubjekt
     <System.ComponentModel.Browsable(False)> Pravnicka = Právnický
     <System.ComponentModel.Browsable(False)> PO = Právnický
     <System.ComponentModel.Browsable(False)> Fyzicka_Ziva = FO_Zivnostnik
+    ' s18f: the other version's numbered names 002's ImportIneXml_LorvezoFa maps the Fyz_Osoba codes to
+    <System.ComponentModel.Browsable(False)> _2_Podnikatel_právnická_osoba = Právnický
+    <System.ComponentModel.Browsable(False)> _1_Podnikatel_fyzická_osoba = Fyzický
+    <System.ComponentModel.Browsable(False)> _0_Nepodnikatel = NezdanOsoba_Obcan
+    <System.ComponentModel.Browsable(False)> _100_Nezadané = Nezaradený
     ' g012d: the third kind of 012 ImportIneXml_LorvezoPok's Fyz_Osoba code (30)
     LOSP = 6
     ' s13g021d: 021 WebObchodVFP's partner code "O" (a foreign partner)
@@ -621,6 +626,8 @@ Public Enum EnumTypPartnera
     <ObneDor.Fw.Data.DescriptionEN("Supplier")> <System.ComponentModel.Description("Dodávateľ")> Dodavatel = 0
     <ObneDor.Fw.Data.DescriptionEN("Purchaser")> <System.ComponentModel.Description("Odberateľ")> Odberatel = 1
     <System.ComponentModel.Browsable(False)> Firma = Odberatel ' s18f: 002 ImportIneXml_ISPadmin's invoiced client (other version's name)
+    <System.ComponentModel.Browsable(False)> _1_Partner = Odberatel ' s18f: 002 ImportIneXml_LorvezoFa's invoiced customer (other version's names)
+    <System.ComponentModel.Browsable(False)> Zakaznik = Odberatel
     <ObneDor.Fw.Data.DescriptionEN("Common")> <System.ComponentModel.Description("Spolu")> Spolu = 2
     ''' <summary>
     ''' Nezaradený at 100 has only an English description, unlike the members above it.

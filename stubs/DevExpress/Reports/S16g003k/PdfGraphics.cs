@@ -43,7 +43,7 @@ namespace DevExpress.Pdf
 
     public partial class PdfDocument
     {
-        internal PdfDocument(int pages, PdfDocumentProcessor owner) : this(0) { for (int i = 0; i < pages; i++) Pages.Add(new PdfPage(owner, i)); }
+        internal PdfDocument(int pages, PdfDocumentProcessor owner) : this(0) { this.owner = owner; for (int i = 0; i < pages; i++) Pages.Add(new PdfPage(owner, i)); }
     }
 
     /// <summary>Collects images drawn at pixel positions (top left origin); AddToPageForeground hands them to a page.</summary>

@@ -54,10 +54,10 @@ Partial Public Class ImportIneXml_IsdocFD
         loasispol.MJ = ukskl.Katalog.MJ
         loasispol.DphSadzba = ukskl.Katalog.DphSadzba
         loasispol.Poznamka = "Skonto".Text2Rtf
-        loasispol.CenaBezDph = Abs(skontoZaklad)
-        loasispol.CenaDph = Abs(skontoZaklad + skontoDph)
-        loasispol.CmCenaBezDph = Abs(skontoZakladCM)
-        loasispol.CmCenaDph = Abs(skontoZakladCM + skontoDphCM)
+        loasispol.CenaBezDph = Math.Abs(skontoZaklad)
+        loasispol.CenaDph = Math.Abs(skontoZaklad + skontoDph)
+        loasispol.CmCenaBezDph = Math.Abs(skontoZakladCM)
+        loasispol.CmCenaDph = Math.Abs(skontoZakladCM + skontoDphCM)
 
         ' Only the base decides the sign. A negative discount base turns the line into a return of
         ' one unit.
@@ -298,33 +298,33 @@ Partial Public Class ImportIneXml_IsdocFD
         ' amounts go to the Cm prices and the Curr amounts go to the home prices.
         If lOasisHlavicka.ZadavatVCudzejMene Then
             If Not lLineExtensionAmount Is Nothing Then
-                loasispol.CmCenaBezDph = Abs(Convert.ToDecimal(lLineExtensionAmount.InnerText.ChrTran(".", ","))) / loasispol.Prijem
+                loasispol.CmCenaBezDph = Math.Abs(Convert.ToDecimal(lLineExtensionAmount.InnerText.ChrTran(".", ","))) / loasispol.Prijem
             End If
 
             If Not lLineExtensionAmountTaxInclusive Is Nothing Then
-                loasispol.CmCenaDph = Abs(Convert.ToDecimal(lLineExtensionAmountTaxInclusive.InnerText.ChrTran(".", ","))) / loasispol.Prijem
+                loasispol.CmCenaDph = Math.Abs(Convert.ToDecimal(lLineExtensionAmountTaxInclusive.InnerText.ChrTran(".", ","))) / loasispol.Prijem
             End If
 
             If Not lLineExtensionAmountCurr Is Nothing Then
-                loasispol.CenaBezDph = Abs(Convert.ToDecimal(lLineExtensionAmountCurr.InnerText.ChrTran(".", ","))) / loasispol.Prijem
+                loasispol.CenaBezDph = Math.Abs(Convert.ToDecimal(lLineExtensionAmountCurr.InnerText.ChrTran(".", ","))) / loasispol.Prijem
             End If
             If Not lLineExtensionAmountTaxInclusiveCurr Is Nothing Then
-                loasispol.CenaDph = Abs(Convert.ToDecimal(lLineExtensionAmountTaxInclusiveCurr.InnerText.ChrTran(".", ","))) / loasispol.Prijem
+                loasispol.CenaDph = Math.Abs(Convert.ToDecimal(lLineExtensionAmountTaxInclusiveCurr.InnerText.ChrTran(".", ","))) / loasispol.Prijem
             End If
         Else
             If Not lLineExtensionAmount Is Nothing Then
-                loasispol.CenaBezDph = Abs(Convert.ToDecimal(lLineExtensionAmount.InnerText.ChrTran(".", ","))) / loasispol.Prijem
+                loasispol.CenaBezDph = Math.Abs(Convert.ToDecimal(lLineExtensionAmount.InnerText.ChrTran(".", ","))) / loasispol.Prijem
             End If
 
             If Not lLineExtensionAmountTaxInclusive Is Nothing Then
-                loasispol.CenaDph = Abs(Convert.ToDecimal(lLineExtensionAmountTaxInclusive.InnerText.ChrTran(".", ","))) / loasispol.Prijem
+                loasispol.CenaDph = Math.Abs(Convert.ToDecimal(lLineExtensionAmountTaxInclusive.InnerText.ChrTran(".", ","))) / loasispol.Prijem
             End If
 
             If Not lLineExtensionAmountCurr Is Nothing Then
-                loasispol.CmCenaBezDph = Abs(Convert.ToDecimal(lLineExtensionAmountCurr.InnerText.ChrTran(".", ","))) / loasispol.Prijem
+                loasispol.CmCenaBezDph = Math.Abs(Convert.ToDecimal(lLineExtensionAmountCurr.InnerText.ChrTran(".", ","))) / loasispol.Prijem
             End If
             If Not lLineExtensionAmountTaxInclusiveCurr Is Nothing Then
-                loasispol.CmCenaDph = Abs(Convert.ToDecimal(lLineExtensionAmountTaxInclusiveCurr.InnerText.ChrTran(".", ","))) / loasispol.Prijem
+                loasispol.CmCenaDph = Math.Abs(Convert.ToDecimal(lLineExtensionAmountTaxInclusiveCurr.InnerText.ChrTran(".", ","))) / loasispol.Prijem
             End If
         End If
 
@@ -333,11 +333,11 @@ Partial Public Class ImportIneXml_IsdocFD
         ' quantity. The sign stays on the quantity and the prices become positive. For example,
         ' quantity -2 and amount 100 give -50, which becomes Prijem -2 and CenaBezDph 50.
         If loasispol.CenaBezDph < 0 Then
-            loasispol.Prijem = -1 * Abs(loasispol.Prijem)
-            loasispol.CenaBezDph = Abs(loasispol.CenaBezDph)
-            loasispol.CenaDph = Abs(loasispol.CenaDph)
-            loasispol.CmCenaBezDph = Abs(loasispol.CmCenaBezDph)
-            loasispol.CmCenaDph = Abs(loasispol.CmCenaDph)
+            loasispol.Prijem = -1 * Math.Abs(loasispol.Prijem)
+            loasispol.CenaBezDph = Math.Abs(loasispol.CenaBezDph)
+            loasispol.CenaDph = Math.Abs(loasispol.CenaDph)
+            loasispol.CmCenaBezDph = Math.Abs(loasispol.CmCenaBezDph)
+            loasispol.CmCenaDph = Math.Abs(loasispol.CmCenaDph)
         End If
 
 

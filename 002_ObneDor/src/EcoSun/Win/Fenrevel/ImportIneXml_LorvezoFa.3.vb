@@ -258,11 +258,11 @@ Partial Public Class ImportIneXml_LorvezoFa
                                                         ' so the filter runs on the Kod property of
                                                         ' tDokladTyp.
                                                         If nPTP("Cis_Fak").InnerText.Substring(4, 1) = "3" Then
-                                                            PDFV.Typ = luow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse($"{NameOf(tUzivatel.Kod)} = ?", "350-RENNOLOR1"))
+                                                            PDFV.Typ = luow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse($"{NameOf(tDokladTyp.Kod)} = ?", "350-RENNOLOR1"))
                                                         ElseIf nPTP("Cis_Fak").InnerText.Substring(4, 1) = "9" Then
-                                                            PDFV.Typ = luow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse($"{NameOf(tUzivatel.Kod)} = ?", "350-MAZDA1"))
+                                                            PDFV.Typ = luow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse($"{NameOf(tDokladTyp.Kod)} = ?", "350-MAZDA1"))
                                                         Else
-                                                            PDFV.Typ = luow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse($"{NameOf(tUzivatel.Kod)} = ?", "350-00"))
+                                                            PDFV.Typ = luow.FindObject(Of tDokladTyp)(CriteriaOperator.Parse($"{NameOf(tDokladTyp.Kod)} = ?", "350-00"))
                                                         End If
 
                                                         PDFV.AplikacnaLogikaVypnuta = True 'vypnem aplikacnu logiku
