@@ -954,6 +954,7 @@ Public Enum eTypCisla
     <ObneDor.Fw.Data.DescriptionEn("Other")>
     Ine
     <System.ComponentModel.Browsable(False)> Telefon = Telefón ' 003 (s15 g003h): other-version names the Pam windows use; hidden, each the same-named member or a value of its own
+    <System.ComponentModel.Browsable(False)> Email = Mail ' s18f: 002 ImportIneXml_ABRA / ImportIneXml_QUALENIA (other version's name)
 End Enum
 
 ''' <summary>
@@ -1237,6 +1238,11 @@ Public Enum eTypKarty
     Obal = 10
     Komis = 20
     Neskladová = 30
+    <System.ComponentModel.Browsable(False)> Neskladova = Neskladová ' s18f: 002 ImportIneXstationWelvaTor (other version's name)
+    <System.ComponentModel.Browsable(False)> Skladova = Tovar ' s18f: 002 ImportIneXmlMelneRio, ImportIneXml_ISPadmin, ImportIneXml_OrionOD (other version's names)
+    <System.ComponentModel.Browsable(False)> Sklad = Tovar
+    <System.ComponentModel.Browsable(False)> MaterialOv = Materiál
+    <System.ComponentModel.Browsable(False)> Zaloha = 185 ' s18f: the other data version's advance (deposit) card 002's ImportIneXml_LorvezoFa creates; a value of its own
     Sada = 31
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> RegistrovanyTovar = 40
@@ -1280,7 +1286,6 @@ Public Enum eTypKarty
     ' s17g002z: the other data version's food-product card kind (002 TlacakKarta's BRILETOR reports print only these unless Stepanow is set)
     <System.ComponentModel.Browsable(False)> VyrobokPotravinaPohladavka = 178
     ' s18e: card kinds 002's imports from other systems (ImportIneEdi*, ImportInePelvino, ImportIneTxtKrosOmega) give a new stock card; the same-named member or a value of its own
-    <System.ComponentModel.Browsable(False)> Skladova = Skladovy
     <System.ComponentModel.Browsable(False)> nezaradena = Undefined
     <System.ComponentModel.Browsable(False)> Karta = 1850
     <System.ComponentModel.Browsable(False)> TypSklad = 1851
