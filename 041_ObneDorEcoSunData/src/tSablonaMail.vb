@@ -53,6 +53,8 @@ Public Class tSablonaMail
         <ComponentModel.Browsable(False)> Sklad = 24
         <ComponentModel.Browsable(False)> MzdSam = 25
         <ComponentModel.Browsable(False)> Zalohova = 26
+        ' s18h: the agenda of the plain mail templates a delivery method (tDoprava.Sablona, 002 EditDoprava) offers
+        <ComponentModel.Browsable(False)> <ComponentModel.Description("Mail")> Mail = 60
         ' r5c: names GenerovanieMailSablonaWin (014) uses for the members above
         Organizacia = Organizacie
         JednostrannyZapocet = JednostranneZapocty

@@ -66,12 +66,12 @@ Namespace EcoSun.Win.Fenrevel
 
 				Dim oznacenia As List(Of Guid)
 				Using uow = New UnitOfWorkEcoSun(Me.ADE)
-					Dim stavy As eFakturaStavPrijatia() = {eFakturaStavPrijatia.Caka, eFakturaStavPrijatia.Nepodarilo}
+					Dim stavy As eFakturaStavPrijatia() = {eFakturaStavPrijatia.PripravenaNaNaimportovanie, eFakturaStavPrijatia.ImportovanieZlyhalo}
 					' Only keys are read here. Each invoice is then reloaded and imported in its
 					' own unit of work, so one failure does not roll back the others.
 					oznacenia = (From prijata In New XPQuery(Of tEfakturaPrijata)(uow)
 											 Where stavy.Contains(prijata.Stav) AndAlso
-														 (Not pouzivatSchvalovanie OrElse prijata.Schvalenie = eWfsStavZaznamu.Schvalene)
+														 (Not pouzivatSchvalovanie OrElse prijata.StavSchvalenia = eWfsStavZaznamu.Schvaleny)
 											 Select prijata.Oid).ToList()
 				End Using
 
@@ -90,14 +90,14 @@ Namespace EcoSun.Win.Fenrevel
 
 							' The state is checked again after reloading, because the invoice may
 							' have been processed since the key list was read.
-							If prijata.Stav <> eFakturaStavPrijatia.Caka AndAlso prijata.Stav <> eFakturaStavPrijatia.Nepodarilo Then
+							If prijata.Stav <> eFakturaStavPrijatia.PripravenaNaNaimportovanie AndAlso prijata.Stav <> eFakturaStavPrijatia.ImportovanieZlyhalo Then
 								Log($"EfakturyAutomatizaciaWin.ImportujEFakturyDoFaDoslych(): eFaktúra {prijata.CisloDokladu} bola medzičasom spracovaná, stav={prijata.Stav}")
 								Continue For
 							End If
 
 							' Approval is checked again for the same reason. A revoked approval
 							' skips the invoice and does not count as a failure.
-							If pouzivatSchvalovanie AndAlso prijata.Schvalenie <> eWfsStavZaznamu.Schvalene Then
+							If pouzivatSchvalovanie AndAlso prijata.StavSchvalenia <> eWfsStavZaznamu.Schvaleny Then
 								Log($"EfakturyAutomatizaciaWin.ImportujEFakturyDoFaDoslych(): eFaktúra {prijata.CisloDokladu} už nie je schválená, import sa vynecháva")
 								Continue For
 							End If
@@ -105,12 +105,12 @@ Namespace EcoSun.Win.Fenrevel
 							' The same document type serves invoices and credit notes. A blank
 							' code yields Nothing instead of an error, because either code may be
 							' left empty.
-							Dim typFa = DajTypDokladu(uow, Me.ADE.Nastavenia.GlobalOasis.eFakturaAutoImportTypFaKod, eTpoh.Prijata_FA, False)
+							Dim typFa = DajTypDokladu(uow, Me.ADE.Nastavenia.GlobalOasis.eFakturaAutoImportTypFaKod, eTpoh.PE, False)
 							Dim nastavenie As New PeppolPrijatyDokladNastavenie With {
 								.Uow = uow,
 								.TypPrijatejFaktury = typFa,
 								.TypPrijatehoDobropisu = typFa,
-								.TypPrijatejPreddavkovejFaktury = DajTypDokladu(uow, Me.ADE.Nastavenia.GlobalOasis.eFakturaAutoImportTypPreddavkovejFaKod, eTpoh.Prijata_Preddavkova_FA, False),
+								.TypPrijatejPreddavkovejFaktury = DajTypDokladu(uow, Me.ADE.Nastavenia.GlobalOasis.eFakturaAutoImportTypPreddavkovejFaKod, eTpoh.PDFD, False),
 								.EfakturaPrijata = prijata,
 								.DatumPrijatia = If(prijata.DatumPrijatia = Date.MinValue, Date.Now, prijata.DatumPrijatia),
 								.ZakladatKarty = Me.ADE.Nastavenia.GlobalOasis.eFakturaAutoImportZakladatKarty,
@@ -185,7 +185,7 @@ Namespace EcoSun.Win.Fenrevel
 
 					If Me.ADE.Nastavenia.GlobalOasis.eFakturaAutoOdosielanieFaktury = True Then
 						doklady.AddRange((From d In New XPQuery(Of tDokladVE)(uow)
-															Where d.Tpoh = eTpoh.Vystavena_FA AndAlso
+															Where d.Tpoh = eTpoh.VE AndAlso
 																		d.FA AndAlso
 																		d.DatumV >= datumOdPoNatlacenie AndAlso
 																		d.DatumV < datumDoPoNatlacenie
@@ -195,7 +195,7 @@ Namespace EcoSun.Win.Fenrevel
 					' Budeme generovať preddavkové faktúry
 					If Me.ADE.Nastavenia.GlobalOasis.eFakturaAutoOdosielaniePreddavkoveFaktury = True Then
 						doklady.AddRange((From d In New XPQuery(Of tDokladPDFV)(uow)
-															Where d.Tpoh = eTpoh.Vystavena_Preddavkova_FA AndAlso
+															Where d.Tpoh = eTpoh.PDFV AndAlso
 																		d.FA AndAlso
 																		d.DatumV >= datumOdPoNatlacenie AndAlso
 																		d.DatumV < datumDoPoNatlacenie
@@ -206,9 +206,9 @@ Namespace EcoSun.Win.Fenrevel
 					doklady = doklady.GroupBy(Function(d) d.Oid).
 						Select(Function(g) g.First()).
 						Where(Function(d) (d.eFakturaOdoslanie Is Nothing OrElse Not EfakturaOdoslaniePravidla.JePrijataPostarom(d.eFakturaOdoslanie.Stav)) AndAlso
-							(d.eFakturaPovinnostOdoslat = eEfakturaPovinnostOdoslat.Povinny OrElse
-							(d.eFakturaPovinnostOdoslat = eEfakturaPovinnostOdoslat.Automaticky AndAlso
-							{eEfakturaPovinnostAutoVyhodnotenie.Nedefinovane, eEfakturaPovinnostAutoVyhodnotenie.NieJePrijimatelProEfakturu}.Contains(d.eFakturaPovinnostAutoVyhodnotenie)))).
+							(d.eFakturaPovinnostOdoslat = eEfakturaPovinnostOdoslat.Odoslat_UrcenePouzivatelom OrElse
+							(d.eFakturaPovinnostOdoslat = eEfakturaPovinnostOdoslat.RozhodnutAutomaticky AndAlso
+							{eEfakturaPovinnostAutoVyhodnotenie.NieJeJasne_RadsejOdoslat, eEfakturaPovinnostAutoVyhodnotenie.Odoslat}.Contains(d.eFakturaPovinnostAutoVyhodnotenie)))).
 						OrderBy(Function(d) d.DatumV).
 						ThenBy(Function(d) d.CisloFa).
 						ToList()
@@ -269,7 +269,7 @@ Namespace EcoSun.Win.Fenrevel
 					vFS.DatumV = Now
 					' Only issued invoices have their due date set. Advance invoices keep whatever
 					' due date they had.
-					If vFS.Tpoh = eTpoh.Vystavena_FA Then
+					If vFS.Tpoh = eTpoh.VE Then
 						' Ak "posunutá dátum splatnosti", tak posunúť splatnosť podľa pôvodného rozstupu
 						If posunutSplatnost Then
 							vFS.DatumSplatnosti = vFS.DatumV.AddDays(pocetDniSplatnosti)
@@ -317,8 +317,8 @@ Namespace EcoSun.Win.Fenrevel
 			End If
 
 			Using uow = New UnitOfWorkEcoSun(Me.ADE)
-				DajTypDokladu(uow, Me.ADE.Nastavenia.GlobalOasis.eFakturaAutoImportTypFaKod, eTpoh.Prijata_FA, False)
-				DajTypDokladu(uow, Me.ADE.Nastavenia.GlobalOasis.eFakturaAutoImportTypPreddavkovejFaKod, eTpoh.Prijata_Preddavkova_FA, False)
+				DajTypDokladu(uow, Me.ADE.Nastavenia.GlobalOasis.eFakturaAutoImportTypFaKod, eTpoh.PE, False)
+				DajTypDokladu(uow, Me.ADE.Nastavenia.GlobalOasis.eFakturaAutoImportTypPreddavkovejFaKod, eTpoh.PDFD, False)
 				DajSklad(uow, Me.ADE.Nastavenia.GlobalOasis.eFakturaAutoImportCielovySkladCislo)
 				DajPredvolenyKatalog(uow)
 			End Using
@@ -362,7 +362,7 @@ Namespace EcoSun.Win.Fenrevel
 
 			If katalog Is Nothing Then Throw New InvalidOperationException($"Predvolený neskladový katalóg s číslom '{hladanyCislo}' neexistuje.")
 			' Only a non-stock catalog card is accepted as the default.
-			If katalog.Charakter <> eCharakterKarty.NeskladovaKarta Then Throw New InvalidOperationException($"Predvolený katalóg '{katalog.CisloNazov}' nie je neskladový.")
+			If katalog.Charakter <> eCharakterKarty.Neskladová Then Throw New InvalidOperationException($"Predvolený katalóg '{katalog.CisloNazov}' nie je neskladový.")
 			Return katalog
 		End Function
 

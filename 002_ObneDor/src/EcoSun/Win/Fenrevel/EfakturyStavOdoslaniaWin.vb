@@ -136,7 +136,7 @@ Public Class EfakturyStavOdoslaniaWin
                 Dim zmenouZmiznutyStav As Boolean = odpoved.IsSuccess AndAlso odpoved.Value.UpdatedAt IsNot Nothing AndAlso stavPred.ZmenaUtc IsNot Nothing AndAlso odpoved.Value.UpdatedAt.Value < stavPred.ZmenaUtc.Value
                 ' An invoice already stored as rejected must not be moved by a new "RE" code. The
                 ' list result is marked failed, so the state update gets no codes.
-                If odpoved.IsSuccess AndAlso returnMls IsNot Nothing AndAlso returnMls.IsSuccess AndAlso faktura.Stav = tEfakturaOdoslana.eStav.Odmietnuta AndAlso resultKody.Contains("RE") Then
+                If odpoved.IsSuccess AndAlso returnMls IsNot Nothing AndAlso returnMls.IsSuccess AndAlso faktura.Stav = eFakturaStavDorucenia.ChybaDorucovania AndAlso resultKody.Contains("RE") Then
                     returnMls = returnMls.SChybouVyhodnotenia("Nové odmietnutie je v rozpore so skôr uloženým hlásením o prijatí; stav zostal zachovaný.")
                 End If
 
