@@ -14,6 +14,13 @@ Public Class WebObchodSpracovanie
 
     Private ReadOnly _ade As AplikaciaDataEcosun
 
+    ' s18h: what 002's uPanelGridWebObchod shows after the run: whether the last run failed, and its message.
+    ''' <summary>True, keď sa posledné spracovanie (SpracujWebObchod) nepodarilo.</summary>
+    Public Property BolaChyba As Boolean
+
+    ''' <summary>Správa posledného spracovania (o skončení alebo o chybe).</summary>
+    Public Property Odpoved As String = String.Empty
+
     Public Sub New(pAplikaciaData As AplikaciaDataEcosun)
         _ade = pAplikaciaData
     End Sub
@@ -44,7 +51,9 @@ Public Class WebObchodSpracovanie
         Dim chyba As String = String.Empty
         Dim obchod As WebObchodBase = DajWebObchod(pWebZaznam)
         If obchod Is Nothing Then
-            RaiseEvent PriebehImp($"Webový obchod ""{pWebZaznam.Kod}"": typ {pWebZaznam.Typ} nemá spracovanie.")
+            BolaChyba = True
+            Odpoved = $"Webový obchod ""{pWebZaznam.Kod}"": typ {pWebZaznam.Typ} nemá spracovanie."
+            RaiseEvent PriebehImp(Odpoved)
             Return False
         End If
 
@@ -64,11 +73,14 @@ Public Class WebObchodSpracovanie
             RemoveHandler obchod.Koniec, AddressOf ObchodKoniec
         End Try
 
+        BolaChyba = Not ok
         If ok Then
-            RaiseEvent PriebehImp($"Webový obchod ""{pWebZaznam.Kod}"": spracovanie skončilo.")
+            Odpoved = $"Webový obchod ""{pWebZaznam.Kod}"": spracovanie skončilo."
+            RaiseEvent PriebehImp(Odpoved)
         Else
             obchod.LogZapis(chyba)
-            RaiseEvent PriebehImp($"Webový obchod ""{pWebZaznam.Kod}"": {chyba}")
+            Odpoved = $"Webový obchod ""{pWebZaznam.Kod}"": {chyba}"
+            RaiseEvent PriebehImp(Odpoved)
         End If
         Return ok
     End Function

@@ -137,6 +137,11 @@ Public Class tWebObchod
         <Description("Dravaren")> Dravaren
         <Description("BaseLinker")> BaseLinker
         <Description("ClickEshop")> ClickEshop
+        ' s18h: the other version's Google feeds (002 uPanelGridWebObchod asks which cards to export for them); hidden,
+        ' as no processing of this version handles them
+        <Browsable(False)> <Description("Google Shopping")> GoogleShopping = 40
+        <Browsable(False)> <Description("Google Merchant Center")> GoogleMerchantCenter = 41
+        <Browsable(False)> <Description("Google Merchant Center API")> GoogleMerchantCenterApi = 42
     End Enum
 
     <ShowInGrid(), DXDisplayName(GetType(tWebObchod), "EcoSunDataRes", "TypSpracovania", "Typ")>
@@ -172,6 +177,8 @@ Public Class tWebObchod
         ' s15g002n: the shops a card is offered to (002 uPanelKatalogDoplUdaje.3 binds the web-shop box when one exists)
         <Browsable(False)> <Description("Bez spracovania")> BezSpracovania = 11
         <Browsable(False)> <Description("Obce")> Obce = 12
+        ' s18h: the other version's feed file processing (002 uPanelGridWebObchod: the Google feeds written as XML/CSV)
+        <Browsable(False)> <Description("XML / CSV")> XML_CSV = 20
     End Enum
 
     <ShowInGrid()>

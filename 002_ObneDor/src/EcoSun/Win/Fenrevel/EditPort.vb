@@ -56,10 +56,10 @@ Public Class EditPort
             Me.BImageComboBoxEditParity.EditValue = 0
             Me.BImageComboBoxEditStopBits.EditValue = 0
         Else
-            Me.BImageComboBoxEditSpeed.EditValue = eSpeed._38400
-            Me.BImageComboBoxEditDataBits.EditValue = eDataBits._8
-            Me.BImageComboBoxEditParity.EditValue = eParity.even
-            Me.BImageComboBoxEditStopBits.EditValue = eStopBits.one
+            Me.BImageComboBoxEditSpeed.EditValue = eSpeed.e38400
+            Me.BImageComboBoxEditDataBits.EditValue = eDataBits.e8
+            Me.BImageComboBoxEditParity.EditValue = eParity.Parna
+            Me.BImageComboBoxEditStopBits.EditValue = eStopBits.e1
         End If
     End Sub
     Private Sub UcStyriEditTlacitka1_PredVykonanimClickTlacitka(ByVal coStlacil As ucStyriEditTlacitka.eTlacitko, ByRef VykonajTlacitko As Boolean) Handles UcStyriEditTlacitka1.PredVykonanimClickTlacitka

@@ -44,7 +44,7 @@ Public Class EditVEPrepravne
         menim = True
         ' These two values belong to group 1 and every other value to group 2. The unused group is
         ' set to 0, meaning no choice.
-        If DokladVE.PrevzatieTovaru = Data.EnumPrevzatieTovaru.DoukaziatELeKtronickyPrijemkuPrijataDoCRZ Or DokladVE.PrevzatieTovaru = Data.EnumPrevzatieTovaru.InyRozhodProvozovatelInframsKedProvozovatelNezabezpecuje Then
+        If DokladVE.PrevzatieTovaru = Data.EnumPrevzatieTovaru.DodavatelDoEU Or DokladVE.PrevzatieTovaru = Data.EnumPrevzatieTovaru.OdberatelDoEU Then
             BRadioGroup1.EditValue = CInt(DokladVE.PrevzatieTovaru)
             BRadioGroup2.EditValue = 0
         Else
@@ -90,7 +90,7 @@ Public Class EditVEPrepravne
             DokladVE.PrevzatieTovaru = BRadioGroup2.EditValue
         End If
         If DokladVE.PrevzatieTovaru = 0 Then
-            DokladVE.PrevzatieTovaru = Data.EnumPrevzatieTovaru.DoukaziatELeKtronickyPrijemkuPrijataDoCRZ
+            DokladVE.PrevzatieTovaru = Data.EnumPrevzatieTovaru.DodavatelDoEU
         End If
         Return MyBase.BeforeSave(TypSave)
     End Function

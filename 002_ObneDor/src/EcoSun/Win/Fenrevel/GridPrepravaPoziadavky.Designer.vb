@@ -32,7 +32,7 @@ Partial Class GridPrepravaPoziadavky
         Me.LayoutControlItem2 = New ObneDor.Fw.Win.bLayoutControlItem()
         Me.SplitterItem1 = New ObneDor.Fw.Win.bSplitterItem()
         Me.BLayoutControlGroup1 = New ObneDor.Fw.Win.bLayoutControlGroup()
-        Me.UPanelGridPrilohy = New ObneDor.EcoSun.Win.Fenrevel.uPanelGridFileEcoSun()
+        Me.UPanelGridPrilohy = New uPanelGridFileEcoSun()
         Me.BLayoutControlItem1 = New ObneDor.Fw.Win.bLayoutControlItem()
         CType(Me.BLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BLayoutControl1.SuspendLayout()

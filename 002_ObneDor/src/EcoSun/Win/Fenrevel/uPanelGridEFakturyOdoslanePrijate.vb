@@ -158,7 +158,7 @@ Public Class uPanelGridEFakturyOdoslanePrijate
             riadenie = "OasisFaDlVE"
             ' Doklad must be a tDokladFenrevelShop, otherwise CType throws InvalidCastException.
             tpoh = CType(EditObjekt.Doklad, tDokladFenrevelShop).Tpoh
-            typDokladu = If(tpoh = eTpoh.VZdp, GetType(tDokladVE), GetType(tDokladPDFV))
+            typDokladu = If(tpoh = eTpoh.VE, GetType(tDokladVE), GetType(tDokladPDFV))
         Else
             If EditObjekt.Doklad Is Nothing Then
                 Info.Zakaz("eFaktúra nemá Ecosunový doklad (Nebola naimportovaná do faktúr došlých)")
@@ -166,7 +166,7 @@ Public Class uPanelGridEFakturyOdoslanePrijate
             End If
             riadenie = "OasisFaDlPE"
             tpoh = CType(EditObjekt.Doklad, tDokladFenrevelShop).Tpoh
-            typDokladu = If(tpoh = eTpoh.PIp, GetType(tDokladPE), GetType(tDokladPDFD))
+            typDokladu = If(tpoh = eTpoh.PE, GetType(tDokladPE), GetType(tDokladPDFD))
         End If
 
         ' The access right is checked against the key chosen above for the sent or received side.
@@ -181,8 +181,8 @@ Public Class uPanelGridEFakturyOdoslanePrijate
             Dim frmDoklady As Form
             ' Only these four tpoh values have an edit form. Any other value throws.
             Select Case tpoh
-                Case eTpoh.VZdp : frmDoklady = New ObneDor.EcoSun.Win.Fenrevel.EditVE(detailParam)
-                Case eTpoh.PIp : frmDoklady = New ObneDor.EcoSun.Win.Fenrevel.EditPE(detailParam)
+                Case eTpoh.VE : frmDoklady = New ObneDor.EcoSun.Win.Fenrevel.EditVE(detailParam)
+                Case eTpoh.PE : frmDoklady = New ObneDor.EcoSun.Win.Fenrevel.EditPE(detailParam)
                 Case eTpoh.PDFV : frmDoklady = New ObneDor.EcoSun.Win.Fenrevel.EditPDFV(detailParam)
                 Case eTpoh.PDFD : frmDoklady = New ObneDor.EcoSun.Win.Fenrevel.EditPDFD(detailParam)
                 Case Else : Throw New Exception("Nerozpoznaný typ dokladu")

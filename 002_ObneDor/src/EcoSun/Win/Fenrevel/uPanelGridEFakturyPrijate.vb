@@ -59,13 +59,13 @@ Public Class uPanelGridEFakturyPrijate
     ''' "Prepare for import" stores PrijateSchvalene; there is no separate ready state.
     ''' </summary>
     Private Sub btnPripravitNaImportovanie_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnNastavStavPripravitNaImportovanie.ItemClick
-        ZmenStavPrijatia(eFakturaStavPrijatia.PrijateSchvalene)
+        ZmenStavPrijatia(eFakturaStavPrijatia.PripravenaNaNaimportovanie)
     End Sub
     Private Sub btnNebudeSaImportovat_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnNastavStavNebudeSaImportovat.ItemClick
-        ZmenStavPrijatia(eFakturaStavPrijatia.PrijateOdmietnute)
+        ZmenStavPrijatia(eFakturaStavPrijatia.NebudeSaImportovat)
     End Sub
     Private Sub btnNeopravnena_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnNastavStavNeopravnena.ItemClick
-        ZmenStavPrijatia(eFakturaStavPrijatia.PrijateNeopravnene)
+        ZmenStavPrijatia(eFakturaStavPrijatia.Neopravnena)
     End Sub
 
     Public Overrides Sub PoInit()

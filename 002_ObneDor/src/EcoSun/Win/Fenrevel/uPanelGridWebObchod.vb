@@ -118,12 +118,12 @@ Public Class uPanelGridWebObchod
 
             ' Google Merchant Center API gets no message here on either outcome. Other types offer
             ' to open the folder on success and show Odpoved on error.
-            If WebZaznam.Typ <> Data.tWebObchod.eTyp.GoogleMerchantCenterApi AndAlso Not WoSpracovanie.BolaChyba Then
+            If WebZaznam.Typ <> tWebObchod.eTyp.GoogleMerchantCenterApi AndAlso Not WoSpracovanie.BolaChyba Then
                 If Info.Yn({WoSpracovanie.Odpoved, "Otvoriť priečinok so súbormi?"}) Then
                     Systemove.OtvorPriecinok(WebZaznam.KomunikacnyAdresar, ProcessWindowStyle.Normal)
                 End If
             Else
-                If WebZaznam.Typ <> Data.tWebObchod.eTyp.GoogleMerchantCenterApi Then Info.Zakaz({WoSpracovanie.Odpoved})
+                If WebZaznam.Typ <> tWebObchod.eTyp.GoogleMerchantCenterApi Then Info.Zakaz({WoSpracovanie.Odpoved})
             End If
         End If
     End Sub
@@ -134,8 +134,8 @@ Public Class uPanelGridWebObchod
     ''' user cancels.
     ''' </summary>
     Private Function DajVyber(WebZaznam As Data.tWebObchod, TlacitkoCaption As String, Optional spusteneCezIniNamiestoManualne As Boolean = False) As Boolean
-        If {Data.tWebObchod.eTyp.GoogleShopping, Data.tWebObchod.eTyp.GoogleMerchantCenter}.Contains(WebZaznam.Typ) AndAlso WebZaznam.TypSpracovania = Data.tWebObchod.eTypSpracovania.XML_CSV Then
-            If WebZaznam.Typ = Data.tWebObchod.eTyp.GoogleMerchantCenter AndAlso Not spusteneCezIniNamiestoManualne Then
+        If {tWebObchod.eTyp.GoogleShopping, tWebObchod.eTyp.GoogleMerchantCenter}.Contains(WebZaznam.Typ) AndAlso WebZaznam.TypSpracovania = tWebObchod.eTypSpracovania.XML_CSV Then
+            If WebZaznam.Typ = tWebObchod.eTyp.GoogleMerchantCenter AndAlso Not spusteneCezIniNamiestoManualne Then
                 ' The offered list holds four fixed choices, then one entry per open stock-card or
                 ' catalog grid window, sorted by caption. The Case strings below must match these
                 ' captions. Option Compare Text makes these comparisons case-insensitive.
@@ -173,7 +173,7 @@ Public Class uPanelGridWebObchod
                 f.BLookUpEditTypVyberu.PremenujItem({eTypVyberu.Skladove}, "Skladové karty označené X")
                 f.BLookUpEditTypVyberu.PremenujItem({eTypVyberu.Vsetko}, "Všetky karty")
 
-                If WebZaznam.Typ = Data.tWebObchod.eTyp.GoogleMerchantCenter Then
+                If WebZaznam.Typ = tWebObchod.eTyp.GoogleMerchantCenter Then
                     f.BLookUpEditTypVyberu.PridajItem(eTypVyberu.Vsetko)
                     f.BLookUpEditTypVyberu.PremenujItem({eTypVyberu.Vsetko}, "Všetky karty")
                 End If
