@@ -7,4 +7,6 @@ Public Enum eTypPohybu
     ' 014 frmVyvojar.5 (r6vyv): the codes tDokladFS.JeDesiatka (202) and JeUzavierka (204) test
     Desiatky = 202
     Uzavierky = 204
+    ' s18h: 002 FormRozrabkaZalletec (the cutting room's internal receipt, tDokladPI): code 152 "Príjem interný - z výroby"
+    Rozrabka = 152
 End Enum

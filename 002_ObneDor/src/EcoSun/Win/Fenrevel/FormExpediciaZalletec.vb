@@ -120,7 +120,7 @@ Public Class FormExpediciaZalletec
         EditDoklad.FA = False
         UPanelGridPolozky.ZakazEdit = True
         UPanelGridPolozky.DC_Postfix = "SkuExp"
-        UPanelGridPolozky.TpohPanelu = eTpoh.e200_Vydajka_expedicna
+        UPanelGridPolozky.TpohPanelu = eTpoh.VE
         UPanelGridPolozky.InitAsChildEdit(EditDoklad, "Polozky", GetType(EditPolPI), AplikaciaWin, True, Nothing, True)
         UPanelGridPolozky.SchovajToolbar(False)
         UPanelGridPolozky.BarVyber.Visible = False
@@ -402,7 +402,7 @@ Public Class FormExpediciaZalletec
     Private Function VytvorObalPolozku(obal As tKartaObal, pocet As Integer) As tPolFS
         Dim pNovaPolozka = New tPolFS(Uow) With {
             .SkladKarta = obal,
-            .CenaBezDph = obal.CenaBezDph1Neviazana,
+            .CenaBezDph = obal.CenaBezDph1,
             .Nazov = obal.Katalog.Nazov,
             .Vydaj = pocet,
             .Vydaj_mj = pocet,
@@ -523,7 +523,7 @@ Public Class FormExpediciaZalletec
             Info.Vystraha("Zvolená objednávka je už načítaná!")
             Return
         End If
-        EditDoklad.PriradObjednavku(pObjednavka, Nothing, True, True, eSposobNapojeniaObj.Prirataj, eSposobOceneniaPoloziekObj.ZoZnamuCien, eSposobUplateniaZliav.SumarneWindowsPlus1V, Nothing, False, Nothing, False, False)
+        EditDoklad.PriradObjednavku(pObjednavka, Nothing, True, True, eSposobNapojeniaObj.Pripojit, eSposobOceneniaPoloziekObj.PodlaFA, eSposobUplateniaZliav.PodlaFA, Nothing, False, Nothing, False, False)
         'Ak by bol Cieľový doklad VS alebo oneskorovacie faktúry, tak sa nuluju len dáte položky, ostatné zostáva, takže sa mu prebalí doklad a on to nemusí robiť ručne, takže musí byť Prirataj.  Pri Expedícii je to nemysliteľné aby to tak bolo.  Takže nuluju ručne. 
         EditDoklad.VybavovalObj = True
         'Takto pozbavím položky odkazov na objednávky a môžem položky vydať.  Resp. preberáme tovar z predajny, takže to nie je vybavovanie«

@@ -166,7 +166,7 @@ Partial Public Class FormRozrabkaZalletec
     End Sub
 
     Private Sub InicializaciaDesign()
-        Me.LayNew.Nacitaj()
+        Me.LayNew.Nacitaj(False)
         Me.UPanelGridPolozky.GridView.RowHeight = 50
 
         If Profil Is Nothing Then Exit Sub

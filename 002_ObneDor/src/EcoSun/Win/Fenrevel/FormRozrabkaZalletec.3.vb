@@ -45,7 +45,7 @@ Partial Public Class FormRozrabkaZalletec
     Private Function VytvorObalPolozku(ByVal obal As tKartaObal, ByVal pocet As Integer) As tPolFS
         Dim lPol As New tPolFS(Uow)
         lPol.SkladKarta = obal
-        lPol.CenaBezDph = obal.CenaBezDph1Neviazana
+        lPol.CenaBezDph = obal.CenaBezDph1
         lPol.Nazov = obal.Katalog.Nazov
         lPol.Prijem = pocet
         lPol.Prijem_mj = pocet
@@ -183,7 +183,7 @@ Partial Public Class FormRozrabkaZalletec
 
         EditDoklad.Polozky.Add(VytvorPolozku())
         ' The running total is reset to 0 only by NovyDoklad.
-        VahaCelkom += Me.HrubaVahaEntered(True)
+        VahaCelkom += Me.VahaAktualna(True)
         UPanelGridPolozky.GridView.MoveLast()
 
         VynulujPolia()

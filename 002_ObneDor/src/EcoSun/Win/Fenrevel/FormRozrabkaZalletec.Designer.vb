@@ -17,7 +17,7 @@ Partial Class FormRozrabkaZalletec
         Me.bLayoutControlHlavne = New ObneDor.Fw.Win.bLayoutControl()
         Me.BButtonEditPrepinacReadOnlyVahaAktualna = New ObneDor.Fw.Win.bButtonEditPrepinacReadOnly()
         Me.BTextEditCislo = New ObneDor.Fw.Win.bTextEdit()
-        Me.DotykPodskupina = New ObneDor.EcoSun.Win.Fenrevel.bDotykSkupina()
+        Me.DotykPodskupina = New ObneDor.EcoSun.Win.bDotykSkupina()
         Me.BSimpleButtonVymazatPolozku = New ObneDor.Fw.Win.bSimpleButtonNotSelectable()
         Me.BSimpleButtonVytlacitStitok = New ObneDor.Fw.Win.bSimpleButtonNotSelectable()
         Me.BTextEditSarza = New ObneDor.Fw.Win.bTextEdit()
@@ -37,8 +37,8 @@ Partial Class FormRozrabkaZalletec
         Me.BSimpleButtonObal1Plus = New ObneDor.Fw.Win.bSimpleButtonNotSelectable()
         Me.BSimpleButtonNotSelectableVazenie = New ObneDor.Fw.Win.bSimpleButtonNotSelectable()
         Me.BSimpleButtonUlozitPolozku = New ObneDor.Fw.Win.bSimpleButtonNotSelectable()
-        Me.Dotyk = New ObneDor.EcoSun.Win.Fenrevel.bDotyk()
-        Me.DotykSkupina = New ObneDor.EcoSun.Win.Fenrevel.bDotykSkupina()
+        Me.Dotyk = New ObneDor.EcoSun.Win.bDotyk()
+        Me.DotykSkupina = New ObneDor.EcoSun.Win.bDotykSkupina()
         Me.BSimpleButtonVybratSarzu = New ObneDor.Fw.Win.bSimpleButtonNotSelectable()
         Me.BLabelControlVahaCelkom = New ObneDor.Fw.Win.bLabelControl()
         Me.BTextEditPolozkaKarta = New ObneDor.Fw.Win.bTextEdit()
@@ -899,7 +899,7 @@ Partial Class FormRozrabkaZalletec
         Me.UPanelGridPolozky.filteringUIContext = Nothing
         Me.UPanelGridPolozky.FormatColumnsDict = Nothing
         Me.UPanelGridPolozky.GridID = Nothing
-        Me.UPanelGridPolozky.GridStatusBar = ObneDor.Fw.Win.bNahladZobrazenia.Skryt
+        Me.UPanelGridPolozky.GridStatusBar = ObneDor.Fw.Win.GridStatusBarItems.Skryt
         Me.UPanelGridPolozky.IsLinqDatasource = False
         Me.UPanelGridPolozky.jePrezeraciMod = False
         Me.UPanelGridPolozky.KontrolovatChybneSumare = False

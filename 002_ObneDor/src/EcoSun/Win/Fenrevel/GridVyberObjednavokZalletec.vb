@@ -59,7 +59,7 @@ Public Class GridVyberObjednavokZalletec
         UPanelGridPolozky.ZakazEdit = True
         '17.09.2021
 
-        UPanelGridPolozky.TpohPanelu = eTpoh.OdberatelskeObjednavky
+        UPanelGridPolozky.TpohPanelu = eTpoh.OD_PFV
         ' Runs only after UPanelGridVE is initialized, because the items grid is bound to it as a
         ' child through "Polozky".
         UPanelGridPolozky.InitAsChildPanel(UPanelGridVE, "Polozky", GetType(EditPol), AplikaciaWin, False, False)
@@ -72,7 +72,7 @@ Public Class GridVyberObjednavokZalletec
         UPanelGridVE.GridView.RowHeight = 50
         UPanelGridVE.SkrytAZakazatEditTlacitka()
         UPanelGridVE.RokVisible = False
-        UPanelGridVE.FaSkl = eFaSkl.OS
+        UPanelGridVE.FaSkl = eFaSkl.SKL
         '' Prečo to neumí na začiatku
 
 
