@@ -249,7 +249,7 @@ Public Class bImageComboBoxEdit
         Next
     End Sub
 
-    Public Sub NastavDisabledItem(ByVal zoznamEnum() As [Enum])
+    Public Sub NastavDisabledItem(ParamArray zoznamEnum() As [Enum])
         Dim itemy As DevExpress.XtraEditors.Controls.ImageComboBoxItemCollection
 
         If Not zoznamEnum Is Nothing Then
@@ -270,7 +270,7 @@ Public Class bImageComboBoxEdit
     ''' <summary>
     ''' Only values still present as items can be re-enabled here.
     ''' </summary>
-    Public Sub NastavEnabledItem(ByVal zoznamEnum() As [Enum])
+    Public Sub NastavEnabledItem(ParamArray zoznamEnum() As [Enum])
         Dim itemy As DevExpress.XtraEditors.Controls.ImageComboBoxItemCollection
 
         If Not zoznamEnum Is Nothing Then

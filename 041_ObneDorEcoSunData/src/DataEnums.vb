@@ -424,6 +424,11 @@ Public Enum eAkaCenaTyp
     <Description("Kalkulačná")> <DescriptionEN("Calculated price")> Kalkulačná = 30
     ' s16g002t: the other version's "entered" price kind 002's Vyroba prices a production receipt with (order value / quantity)
     <Browsable(False)> Zadana = 50
+    ' s18h: the other version's price kinds 002's EditWebObchod removes from its export-price choice; hidden
+    <Browsable(False)> PredajnaCena = 51
+    <Browsable(False)> Individualna = 52
+    <Browsable(False)> Oddelovac = 53
+    <Browsable(False)> SkupinovaInfo = 54
 End Enum
 
 ''' <summary>

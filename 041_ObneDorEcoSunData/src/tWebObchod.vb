@@ -142,6 +142,33 @@ Public Class tWebObchod
         <Browsable(False)> <Description("Google Shopping")> GoogleShopping = 40
         <Browsable(False)> <Description("Google Merchant Center")> GoogleMerchantCenter = 41
         <Browsable(False)> <Description("Google Merchant Center API")> GoogleMerchantCenterApi = 42
+        ' s18h: the other version's shop types 002's EditWebObchod sets its form up for; hidden, as no processing of this
+        ' version handles them
+        <Browsable(False)> ECO_SUN = 43
+        <Browsable(False)> AgiliaOdberatel = 44
+        <Browsable(False)> KartazExportu = 45
+        <Browsable(False)> Excel_Katalog_Xxx = 46
+        <Browsable(False)> KartazExportuAgiliaDoxml = 47
+        <Browsable(False)> XMLUniverzalny = 48
+        <Browsable(False)> Kuryr = 49
+        <Browsable(False)> KartazExportuAgiliaCinit = 50
+        <Browsable(False)> AgiliaAlza = 51
+        <Browsable(False)> Vysporiadany_pohlad = 52
+        <Browsable(False)> BASE_Duplikovat = 53
+        <Browsable(False)> ANDROMEDA_ALZA_EU = 54
+        <Browsable(False)> Nayax = 55
+        <Browsable(False)> Pohoda = 56
+        <Browsable(False)> WebJet = 57
+        <Browsable(False)> Outlook = 58
+        <Browsable(False)> SMail = 59
+        <Browsable(False)> SMailLc = 60
+        <Browsable(False)> OutlookRegex = 61
+        <Browsable(False)> QuickSol = 62
+        <Browsable(False)> ElComm = 63
+        <Browsable(False)> Pedas = 64
+        <Browsable(False)> Winstrom = 65
+        <Browsable(False)> Bestxml = 66
+        <Browsable(False)> iMex = 67
     End Enum
 
     <ShowInGrid(), DXDisplayName(GetType(tWebObchod), "EcoSunDataRes", "TypSpracovania", "Typ")>
@@ -179,6 +206,15 @@ Public Class tWebObchod
         <Browsable(False)> <Description("Obce")> Obce = 12
         ' s18h: the other version's feed file processing (002 uPanelGridWebObchod: the Google feeds written as XML/CSV)
         <Browsable(False)> <Description("XML / CSV")> XML_CSV = 20
+        ' s18h: the other version's processing kinds 002's EditWebObchod enables or disables per shop type; hidden
+        <Browsable(False)> Export = 21
+        <Browsable(False)> KazdyDeklTovarOsobitneSkladoveDoklady = 22
+        <Browsable(False)> Minimalizovany = 23
+        <Browsable(False)> AllToys = 24
+        <Browsable(False)> XMLExport_C_CarVipmart = 25
+        <Browsable(False)> T_elektronika = 26
+        <Browsable(False)> Pravidelny = 27
+        <Browsable(False)> ObjektyExp = 28
     End Enum
 
     <ShowInGrid()>

@@ -18,16 +18,16 @@ Partial Public Class EditWebObchod
 		xpSklady2.DisplayableProperties = $"{tSklad.cnCislo};{tSklad.cnNazov};{tSklad.cnCisloNazov}"
 		' Only customer price lists (Odberatelsky) are offered for the export price list, sorted
 		' by name.
-		xpCenniky = New XPCollectionSun(Of tCennik)(EditUnitOfWork, CriteriaOperator.Parse($"{tCennik.cnTyp} = ?", tCennik.eTypCennika.Odberatelsky)) With {.Sorting = New SortingCollection(New SortProperty(tCennik.cnNazov, DevExpress.Xpo.DB.SortingDirection.Ascending))}
+		xpCenniky = New XPCollectionSun(Of tCennik)(EditUnitOfWork, CriteriaOperator.Parse($"{tCennik.cnTyp} = ?", tCennik.eTypCennika.Na_zákazníka)) With {.Sorting = New SortingCollection(New SortProperty(tCennik.cnNazov, DevExpress.Xpo.DB.SortingDirection.Ascending))}
 		xpCenniky.DisplayableProperties = $"{tCennik.cnNazov};{tCennik.cnOid}"
 
 		Dim ZoradenieKodAsc As New SortProperty(tDokladTyp.cnKod, DevExpress.Xpo.DB.SortingDirection.Ascending)
 		' Order and quote imports get separate collections, filtered by movement type Objednavka
 		' and CenovaPonuka. The same ascending sort by code is reused for both.
-		xpTypyDokladovObjednavky = New XPCollectionSun(Of tDokladTyp)(EditUnitOfWork, CriteriaOperator.Parse("TypPohybu.Tpoh = ?", CObj(eTpoh.Objednavka)), ZoradenieKodAsc)
+		xpTypyDokladovObjednavky = New XPCollectionSun(Of tDokladTyp)(EditUnitOfWork, CriteriaOperator.Parse("TypPohybu.Tpoh = ?", CObj(eTpoh.OD_PFV)), ZoradenieKodAsc)
 		xpTypyDokladovObjednavky.DisplayableProperties = $"{tDokladTyp.cnKod};{tDokladTyp.cnNazov}"
 
-		xpTypyDokladovCenovePonuky = New XPCollectionSun(Of tDokladTyp)(EditUnitOfWork, CriteriaOperator.Parse("TypPohybu.Tpoh = ?", CObj(eTpoh.CenovaPonuka)), ZoradenieKodAsc)
+		xpTypyDokladovCenovePonuky = New XPCollectionSun(Of tDokladTyp)(EditUnitOfWork, CriteriaOperator.Parse("TypPohybu.Tpoh = ?", CObj(eTpoh.CP)), ZoradenieKodAsc)
 		xpTypyDokladovCenovePonuky.DisplayableProperties = $"{tDokladTyp.cnKod};{tDokladTyp.cnNazov}"
 
 		BindImageComboBoxEditEnum(BImageComboBoxEditTyp, GetType(tWebObchod.eTyp), tWebObchod.cnTyp, True)
@@ -44,9 +44,9 @@ Partial Public Class EditWebObchod
 		BindXpoLookupView(BLookUpEditXnoFTP, tWebObchod.cnNazov, GetView(Of tPripojenieFTP)(Nothing, Nothing), BindProperty(tWebObchod.cnPripojenieFTP), New String() {tPripojenieFTP.cnNazov, tPripojenieFTP.cnServer}, 0)
 		BindImageComboBoxEditEnum(BImageComboBoxEditVarianty, GetType(tKatalog.eVariantTyp), tWebObchod.cnVariantTyp, False)
 		' Only the captions are replaced. The stored enum values stay the same.
-		BImageComboBoxEditVarianty.PremenujItem(New [Enum]() {tKatalog.eVariantTyp.VsetkyHlavneKarty}, New String() {"Všetky (sumárne aj varianty)"})
-		BImageComboBoxEditVarianty.PremenujItem(New [Enum]() {tKatalog.eVariantTyp.LenHlavneKarty}, New String() {"Len sumárne karty"})
-		BImageComboBoxEditVarianty.PremenujItem(New [Enum]() {tKatalog.eVariantTyp.LenVariantneKarty}, New String() {"Len variantné karty"})
+		BImageComboBoxEditVarianty.PremenujItem(New [Enum]() {tKatalog.eVariantTyp.Ziadny}, New String() {"Všetky (sumárne aj varianty)"})
+		BImageComboBoxEditVarianty.PremenujItem(New [Enum]() {tKatalog.eVariantTyp.Sumarny}, New String() {"Len sumárne karty"})
+		BImageComboBoxEditVarianty.PremenujItem(New [Enum]() {tKatalog.eVariantTyp.[Variant]}, New String() {"Len variantné karty"})
 		BindImageComboBoxEditEnum(BImageComboBoxEditKartyExpCena, GetType(eAkaCenaTyp), tWebObchod.cnKartyExpCena, False)
 		OdstranNepouzivaneCeny(BImageComboBoxEditKartyExpCena)
 		' The VAT rate lookups list every VAT rate without a filter. An empty value appears as
@@ -172,29 +172,29 @@ Partial Public Class EditWebObchod
 	''' SkupinovaInfo are always removed, whatever the settings.
 	''' </summary>
 	Private Sub OdstranNepouzivaneCeny(pPrvok As ObneDor.Fw.Win.bImageComboBoxEdit)
-		If ADE.Nastavenia.GlobalOasis.CharakterCeny1 = eCharakterCeny.Neinicializovany Then
-			pPrvok.OdstranItem(eAkaCenaTyp.Cena1)
+		If ADE.Nastavenia.GlobalOasis.CharakterCeny1 = eCharakterCeny.Nepoužívať Then
+			pPrvok.OdstranItem(eAkaCenaTyp.Cena_1)
 		End If
-		If ADE.Nastavenia.GlobalOasis.CharakterCeny2 = eCharakterCeny.Neinicializovany Then
-			pPrvok.OdstranItem(eAkaCenaTyp.Cena2)
+		If ADE.Nastavenia.GlobalOasis.CharakterCeny2 = eCharakterCeny.Nepoužívať Then
+			pPrvok.OdstranItem(eAkaCenaTyp.Cena_2)
 		End If
-		If ADE.Nastavenia.GlobalOasis.CharakterCeny3 = eCharakterCeny.Neinicializovany Then
-			pPrvok.OdstranItem(eAkaCenaTyp.Cena3)
+		If ADE.Nastavenia.GlobalOasis.CharakterCeny3 = eCharakterCeny.Nepoužívať Then
+			pPrvok.OdstranItem(eAkaCenaTyp.Cena_3)
 		End If
-		If ADE.Nastavenia.GlobalOasis.CharakterCeny4 = eCharakterCeny.Neinicializovany Then
-			pPrvok.OdstranItem(eAkaCenaTyp.Cena4)
+		If ADE.Nastavenia.GlobalOasis.CharakterCeny4 = eCharakterCeny.Nepoužívať Then
+			pPrvok.OdstranItem(eAkaCenaTyp.Cena_4)
 		End If
-		If ADE.Nastavenia.GlobalOasis.CharakterCeny5 = eCharakterCeny.Neinicializovany Then
-			pPrvok.OdstranItem(eAkaCenaTyp.Cena5)
+		If ADE.Nastavenia.GlobalOasis.CharakterCeny5 = eCharakterCeny.Nepoužívať Then
+			pPrvok.OdstranItem(eAkaCenaTyp.Cena_5)
 		End If
-		If ADE.Nastavenia.GlobalOasis.CharakterCeny6 = eCharakterCeny.Neinicializovany Then
-			pPrvok.OdstranItem(eAkaCenaTyp.Cena6)
+		If ADE.Nastavenia.GlobalOasis.CharakterCeny6 = eCharakterCeny.Nepoužívať Then
+			pPrvok.OdstranItem(eAkaCenaTyp.Cena_6)
 		End If
-		If ADE.Nastavenia.GlobalOasis.CharakterCeny7 = eCharakterCeny.Neinicializovany Then
-			pPrvok.OdstranItem(eAkaCenaTyp.Cena7)
+		If ADE.Nastavenia.GlobalOasis.CharakterCeny7 = eCharakterCeny.Nepoužívať Then
+			pPrvok.OdstranItem(eAkaCenaTyp.Cena_7)
 		End If
-		If ADE.Nastavenia.GlobalOasis.CharakterCeny8 = eCharakterCeny.Neinicializovany Then
-			pPrvok.OdstranItem(eAkaCenaTyp.Cena8)
+		If ADE.Nastavenia.GlobalOasis.CharakterCeny8 = eCharakterCeny.Nepoužívať Then
+			pPrvok.OdstranItem(eAkaCenaTyp.Cena_8)
 		End If
 
 		pPrvok.OdstranItem(eAkaCenaTyp.PredajnaCena)
@@ -207,28 +207,28 @@ Partial Public Class EditWebObchod
 	''' left as Neinicializovany are not offered.
 	''' </summary>
 	Private Sub NaplnPouzivaneCeny()
-		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny1 = eCharakterCeny.Neinicializovany Then
+		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny1 = eCharakterCeny.Nepoužívať Then
 			BCheckedComboBoxEditKartyExpCeny.Properties.Items.Add(VratCheckedListBoxItem(1))
 		End If
-		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny2 = eCharakterCeny.Neinicializovany Then
+		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny2 = eCharakterCeny.Nepoužívať Then
 			BCheckedComboBoxEditKartyExpCeny.Properties.Items.Add(VratCheckedListBoxItem(2))
 		End If
-		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny3 = eCharakterCeny.Neinicializovany Then
+		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny3 = eCharakterCeny.Nepoužívať Then
 			BCheckedComboBoxEditKartyExpCeny.Properties.Items.Add(VratCheckedListBoxItem(3))
 		End If
-		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny4 = eCharakterCeny.Neinicializovany Then
+		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny4 = eCharakterCeny.Nepoužívať Then
 			BCheckedComboBoxEditKartyExpCeny.Properties.Items.Add(VratCheckedListBoxItem(4))
 		End If
-		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny5 = eCharakterCeny.Neinicializovany Then
+		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny5 = eCharakterCeny.Nepoužívať Then
 			BCheckedComboBoxEditKartyExpCeny.Properties.Items.Add(VratCheckedListBoxItem(5))
 		End If
-		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny6 = eCharakterCeny.Neinicializovany Then
+		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny6 = eCharakterCeny.Nepoužívať Then
 			BCheckedComboBoxEditKartyExpCeny.Properties.Items.Add(VratCheckedListBoxItem(6))
 		End If
-		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny7 = eCharakterCeny.Neinicializovany Then
+		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny7 = eCharakterCeny.Nepoužívať Then
 			BCheckedComboBoxEditKartyExpCeny.Properties.Items.Add(VratCheckedListBoxItem(7))
 		End If
-		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny8 = eCharakterCeny.Neinicializovany Then
+		If Not ADE.Nastavenia.GlobalOasis.CharakterCeny8 = eCharakterCeny.Nepoužívať Then
 			BCheckedComboBoxEditKartyExpCeny.Properties.Items.Add(VratCheckedListBoxItem(8))
 		End If
 	End Sub

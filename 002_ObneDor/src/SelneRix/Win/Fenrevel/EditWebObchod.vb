@@ -32,15 +32,15 @@ Partial Public Class EditWebObchod
             tp.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
         Next
         Select Case ds
-            Case tWebObchod.eTypSpracovania.KartyExp
+            Case tWebObchod.eTypSpracovania.SkladoveKarty
                 BLayoutControlGroupKartyExp.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-            Case tWebObchod.eTypSpracovania.ObjImp
+            Case tWebObchod.eTypSpracovania.Objednavky
                 BLayoutControlGroupObjednavkyImp.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             Case tWebObchod.eTypSpracovania.Organizacie
                 BLayoutControlGroupOrganizacie.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-            Case tWebObchod.eTypSpracovania.CenovePonukyExp
+            Case tWebObchod.eTypSpracovania.CenovePonuky
                 BLayoutControlGroupCenovePonuky.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-            Case tWebObchod.eTypSpracovania.StavyObjExp
+            Case tWebObchod.eTypSpracovania.StavyObjednavok
                 BLayoutControlGroupStavyObj.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
             ' Object export shows products, orders and quotes together. The tab headers are
             ' switched off because no single tab is chosen.
@@ -81,7 +81,7 @@ Partial Public Class EditWebObchod
         BLayoutControlItem4.ContentVisible = False
         BLayoutControlItemDalsieSklady.ContentVisible = False
         ' This is true only for order import from Shoptet or ElComm.
-        Dim bZbierkaObjednavokOutlook = ds = tWebObchod.eTypSpracovania.ObjImp AndAlso (tt = tWebObchod.eTyp.Shoptet OrElse tt = tWebObchod.eTyp.ElComm)
+        Dim bZbierkaObjednavokOutlook = ds = tWebObchod.eTypSpracovania.Objednavky AndAlso (tt = tWebObchod.eTyp.Shoptet OrElse tt = tWebObchod.eTyp.ElComm)
         SetVisibility(layObjZalozitNovuOrgAkRozdielnyEmail, bZbierkaObjednavokOutlook, bZbierkaObjednavokOutlook)
         BLayoutControlItemObjNenajdenaPolBodkova.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
         ' The document-type groups stay hidden unless ElComm order import shows them below.
@@ -123,15 +123,15 @@ Partial Public Class EditWebObchod
                 ' Variants appear only when the global variants module setting is on, even for
                 ' Shoptet.
                 If ADE.Nastavenia.Global.FenrevelModulyVarianty Then layVarianty.ContentVisible = True
-                If ds = tWebObchod.eTypSpracovania.KartyExp Then
+                If ds = tWebObchod.eTypSpracovania.SkladoveKarty Then
                     layGenerovatPrazdneTagy.ContentVisible = True
                 End If
                 ' Exclusion applies to product export and to customers.
-                If ds = tWebObchod.eTypSpracovania.KartyExp Or ds = tWebObchod.eTypSpracovania.Organizacie Then
+                If ds = tWebObchod.eTypSpracovania.SkladoveKarty Or ds = tWebObchod.eTypSpracovania.Organizacie Then
                     layVyradit.ContentVisible = True
                 End If
                 ' For Shoptet the FTP item is shown only for product export.
-                layFTP.ContentVisible = ds = tWebObchod.eTypSpracovania.KartyExp
+                layFTP.ContentVisible = ds = tWebObchod.eTypSpracovania.SkladoveKarty
             ' Outlook and OutlookRegex have empty branches on purpose. They keep the tab picked by
             ' the processing kind, show no price items, and do not reach Case Else, which would
             ' hide the whole tab group.
@@ -166,24 +166,24 @@ Partial Public Class EditWebObchod
                 BLayoutControlItemCena.ContentVisible = True
                 ' For QuickSol and ElComm, FTP is shown only for product export and order-status
                 ' export.
-                layFTP.ContentVisible = {tWebObchod.eTypSpracovania.KartyExp, tWebObchod.eTypSpracovania.StavyObjExp}.Contains(ds)
+                layFTP.ContentVisible = {tWebObchod.eTypSpracovania.SkladoveKarty, tWebObchod.eTypSpracovania.StavyObjednavok}.Contains(ds)
                 If tt = tWebObchod.eTyp.ElComm Then
-                    If ds = tWebObchod.eTypSpracovania.KartyExp Then
+                    If ds = tWebObchod.eTypSpracovania.SkladoveKarty Then
                         layMena.ContentVisible = True
                     End If
                     SetVisibility(layCisloNeskladovejKartyPrePolozkuZlavy, False, False)
                     ' ElComm options are split by processing kind. Each block shows only the items
                     ' that kind uses, on top of the defaults hidden above.
-                    If ds = tWebObchod.eTypSpracovania.ObjImp Then
+                    If ds = tWebObchod.eTypSpracovania.Objednavky Then
                         SetVisibility(New DevExpress.XtraLayout.LayoutControlItem() {layObjednavkyLinkNaStiahnutieXML,
                                       layObjKrajina}, True, True)
                         SetVisibility(New IEnumerable(Of DevExpress.XtraLayout.BaseLayoutItem)() {prvkyObjTypyDoklSk, prvkyObjTypyDoklEu}, True, True)
-                    ElseIf ds = tWebObchod.eTypSpracovania.KartyExp Then
+                    ElseIf ds = tWebObchod.eTypSpracovania.SkladoveKarty Then
                         SetVisibility(New DevExpress.XtraLayout.LayoutControlItem() {layOdstranLokalneXmlPoOdoslani,
                                       layExportovaneTagy, layExportovaneTagyVratanePopisu,
                                       layDphSadzbaZakladna, laySadzbaDphZnizena,
                                       layExportovanieKategorie, layExportovatSkupinoveKartyAkoVarianty, layNerozpisovatStavyPoSkladoch}, True, True)
-                    ElseIf ds = tWebObchod.eTypSpracovania.StavyObjExp Then
+                    ElseIf ds = tWebObchod.eTypSpracovania.StavyObjednavok Then
                         SetVisibility(New DevExpress.XtraLayout.LayoutControlItem() {layExportStavovObjExportovatPoZmeneStavu}, True, True)
                     End If
                 End If

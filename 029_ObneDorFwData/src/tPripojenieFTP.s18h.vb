@@ -1,0 +1,8 @@
+' s18h: written from its caller (002's EditWebObchod, the other version's web-shop window, which names the fields it
+' binds, sorts and filters by through these constants): the name of each such property of tPripojenieFTP.
+Partial Public Class tPripojenieFTP
+
+    Public Const cnNazov As String = NameOf(Nazov)
+    Public Const cnServer As String = NameOf(Server)
+
+End Class

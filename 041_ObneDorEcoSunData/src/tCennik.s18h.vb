@@ -1,0 +1,9 @@
+' s18h: written from its caller (002's EditWebObchod, the other version's web-shop window, which names the fields it
+' binds, sorts and filters by through these constants): the name of each such property of tCennik.
+Partial Public Class tCennik
+
+    Public Const cnNazov As String = NameOf(Nazov)
+    Public Const cnOid As String = NameOf(Oid)
+    Public Const cnTyp As String = NameOf(Typ)
+
+End Class

@@ -1,0 +1,7 @@
+' s18h: written from its caller (002's EditWebObchod, the other version's web-shop window, which names the fields it
+' binds, sorts and filters by through these constants): the name of each such property of tMena.
+Partial Public Class tMena
+
+    Public Const cnKodMeny As String = NameOf(KodMeny)
+
+End Class
