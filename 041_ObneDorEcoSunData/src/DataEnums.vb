@@ -436,6 +436,11 @@ Public Enum eAkaCenaTyp
     <Browsable(False)> Cena6 = Cena_6
     <Browsable(False)> Cena7 = Cena_7
     <Browsable(False)> Cena8 = Cena_8
+    ' s18h: the other version's price kinds 002's EditWebObchod removes from its export-price choice; hidden
+    <Browsable(False)> PredajnaCena = 51
+    <Browsable(False)> Individualna = 52
+    <Browsable(False)> Oddelovac = 53
+    <Browsable(False)> SkupinovaInfo = 54
 End Enum
 
 ''' <summary>
