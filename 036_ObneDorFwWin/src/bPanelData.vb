@@ -11,7 +11,7 @@ Public Class bPanelData
     Private _jePrezeraciMod As Boolean
 
     ''' <summary>The grid panel this panel is a child of (its rows follow the parent's focused row).</summary>
-    Public ParentPanel As uPanelGrid
+    Public WithEvents ParentPanel As uPanelGrid
 
     ''' <summary>Browse-only panel: nothing may be changed through it.</summary>
     Public Overridable Property jePrezeraciMod As Boolean

@@ -14,7 +14,7 @@ Public Class uPanelGridRpDepartmenty
         ZapniIbaEdit()
         ' When EditRP is Nothing the comparison gives Nothing, which If treats as False, so new
         ' and copy stay enabled.
-        If EditRP?.Vyrobca <> Data.eVyrobcaRP.AutodromINT Then VypniNovyCopy()
+        If EditRP?.Vyrobca <> eVyrobcaRP.AutodromINT Then VypniNovyCopy()
     End Sub
 
     Private Sub BarButtonItemFromERP_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemFromERP.ItemClick

@@ -65,7 +65,7 @@ Public Class FormVyberPreDepartment
         ' also drops duplicate groups. This department's own groups are listed through
         ' vybranePolozky instead.
         polozkyNaVyber = (From ts In New XPQuery(Of tKartaSkupina)(vybranyDepartment.Uow)
-                          Select ts).ToList.Except(vybraneTS).ToList
+                          Select ts).ToList.Cast(Of XPObjectObneDor).Except(vybraneTS).ToList
     End Sub
 
 End Class
