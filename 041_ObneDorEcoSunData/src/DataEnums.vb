@@ -303,6 +303,8 @@ Public Enum eCharakterKarty
     ' s17g002w: names of the other version 002's shop sale windows use; hidden, next free values
     <System.ComponentModel.Browsable(False)> Bezny = 51
     <System.ComponentModel.Browsable(False)> Poistka = 52
+    ' s18d: the undetermined character 002's register window (EditRegPokladnica) sends no product/material type for
+    <System.ComponentModel.Browsable(False)> Neurcene = 53
 End Enum
 
 #End Region
@@ -580,6 +582,12 @@ Public Enum eCenoveHladiny
     <Browsable(False)> <Description("Veľkoobchod")> Velkoobchod = 71
     <Browsable(False)> <Description("S DPH")> S_DPH = 72
     <Browsable(False)> <Description("Distribútorská cena")> eDistributorskaCena = 73
+    ' s18d: levels of the other version that 002's register window (EditRegPokladnica) takes out of its price list
+    <Browsable(False)> <Description("PZ bez DPH")> PZBezDph = 74
+    <Browsable(False)> <Description("PZ s DPH")> PZSDph = 75
+    <Browsable(False)> <Description("PZ poznámka")> PZPoznamka = 76
+    <Browsable(False)> <Description("PZ prodejka")> PZProdejka = 77
+    <Browsable(False)> <Description("Vlastná cena")> ownPrice = 78
 End Enum
 
 Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu
@@ -610,6 +618,8 @@ Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu
     <System.ComponentModel.Browsable(False)> ZaokruhlenieKDph = 131
     ' s17g002pd: the other version's line of a component combination (002 TlacakObjednavkaKominov leaves it out of its sums)
     <System.ComponentModel.Browsable(False)> KombinaciaKomponentov = 119
+    ' s18d: the other version's deposit line (002 RpFiskalPro marks the deposit items of register receipts)
+    <System.ComponentModel.Browsable(False)> ZC = 132
 End Enum
 
 ''' <summary>

@@ -253,6 +253,9 @@ Public Enum eFormaUhrady
     <Browsable(False)> <Description("Šekom")> Šekov = 172
     ' s17g002pd: the other version's payment form 002's TlacakNevysporiadanychUhrad follows from a proforma's payment
     <System.ComponentModel.Browsable(False)> PDP = 173
+    ' s18d: forms of payment of the other version 002's RpFiskalPro gives terminal and voucher-card tenders
+    <System.ComponentModel.Browsable(False)> CashBack = 174
+    <System.ComponentModel.Browsable(False)> VoucherKarta_3 = 175
 End Enum
 Public Enum eFormaUhradyOrg
     ''' <summary>
@@ -511,6 +514,8 @@ Public Enum eDruhPlatidla
     <System.ComponentModel.Browsable(False)> _0_BezPlatidla = 99
     ' s17g002pd: the other version's tender 002's TlacakPokladnicnyDoklad tests beside cash (HOT)
     <System.ComponentModel.Browsable(False)> Sklad = 92
+    ' s18d: the other version's voucher-card tender 002's RpFiskalPro gives its own form of payment
+    <System.ComponentModel.Browsable(False)> VoucherKarta = 93
 End Enum
 
 Public Enum eEshopStavProduktu

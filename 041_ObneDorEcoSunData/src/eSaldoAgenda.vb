@@ -78,4 +78,6 @@ Public Enum eSaldoAgenda
     MajetokNeskladovehoMinus = -18
     ' s17g002w: names of the other version 002's shop sale windows use; hidden, next free values (the shop's deposit ledger)
     <System.ComponentModel.Browsable(False)> FenrevelZalohyPredaj = 19
+    ' s18d: the other version's agenda of the eKasa advance lists 002's RpFiskalPro books its receipts in
+    <System.ComponentModel.Browsable(False)> eKasaZalohovyListOPF = 29
 End Enum

@@ -63,4 +63,6 @@ Public Enum eZdrojOBJD
     <System.ComponentModel.Browsable(False)> ImportCSVP_40 = 181
     ' s14g002k: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> PredchOdober = 187
+    ' s18d: the other version's source of a document made from received sales (002 RpFiskalPro)
+    <System.ComponentModel.Browsable(False)> Prijem = 190
 End Enum

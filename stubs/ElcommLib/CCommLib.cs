@@ -33,6 +33,10 @@ namespace Elcom.ElcommLib
         E_NO_RECORD = -13,
         E_WRONG_PARAMETER = -14,
         E_FILE = -15,
+        // the names older versions of the library give: no error, end of a table, an empty table
+        NoError = OK,
+        DBEof = E_NO_MORE_RECORD,
+        DBEmptyTable = -16,
     }
 
     /// <summary>The register models the library knows.</summary>
@@ -350,7 +354,7 @@ namespace Elcom.ElcommLib
                 new Column("PLU_QUANTITY", 0, "0"), new Column("PLU_AMOUNT", 0, "0.00"));
 
             var tax = Add("TAXGROUP", 6, false, new Column("TAXGROUP_RATE", 6, "0.00"), new Column("TAXGROUP_TYPE", 0, "0"));
-            string[] rates = { "23.00", "19.00", "5.00", "0.00" };
+            string[] rates = { "23", "19", "5", "0" };
             for (int i = 0; i < rates.Length; i++) tax.Records[i + 1] = new[] { rates[i], "0" };
 
             var mj = Add("MEASUREUNIT", 10, false, new Column("MEASUREUNIT_NAME", 4, ""));

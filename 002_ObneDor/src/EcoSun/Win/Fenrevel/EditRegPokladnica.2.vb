@@ -77,7 +77,7 @@ Partial Public Class EditRegPokladnica
             ' Applies in both new and update mode, so any register whose PredajnaCena is 0 opens
             ' with price level A instead of no level.
             If EditRP.PredajnaCena = 0 Then
-                EditRP.PredajnaCena = eCenoveHladiny.A
+                EditRP.PredajnaCena = eCenoveHladiny.Cena_1
             End If
 
             ' Called last, after the default price level has been set on the record.

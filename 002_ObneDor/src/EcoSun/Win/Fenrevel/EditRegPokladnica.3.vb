@@ -32,15 +32,15 @@ Partial Public Class EditRegPokladnica
         BindXpoTextEdit(BTextEditHeslo, NameOf(EditRP.Heslo))
         BindImageComboBoxEditEnum(BImageComboBoxEditVyrobca, GetType(Data.eVyrobcaRP), NameOf(EditRP.Vyrobca), False)
         BindImageComboBoxEditEnum(BImageComboBoxEditKrajina, GetType(Data.eCountryCode), NameOf(EditRP.Krajina), False)
-        SetLookupToList(BLookUpEditTyp, Nothing, "Nazov", "Nazov", {New ColumnInfo("Názov", NameOf(Data.tTypRP.Nazov))})
+        SetLookupToList(BLookUpEditTyp, Nothing, "Nazov", "Nazov", {New ColumnInfo("Názov", NameOf(ItemRP.Nazov))})
 
         BindXpoLookupView(BLookUpEditXnoPort, NameOf(Data.tPort.Name), GetView(Of Data.tPort)(), NameOf(EditRP.Port) & "!", {NameOf(Data.tPort.Name)})
         BindXpoLookupView(BLookUpEditXnoSklad, "CisloNazov", GetView(Of Data.tSklad), NameOf(EditRP.Sklad) & "!", {"Cislo", "Nazov", "$CisloNazov"})
         BLookUpEditXnoSklad.VypniEditTlacitka = True
         BLookUpEditXnoSklad.VypniGridTlacitko = True
        
-        SetLookupToList(BLookUpEditCennik, Nothing, "Nazov", "ID", {New ColumnInfo("Názov", NameOf(Data.tCennikRp.Nazov)),
-                                                                    New ColumnInfo("Id", NameOf(Data.tCennikRp.ID))})
+        SetLookupToList(BLookUpEditCennik, Nothing, "Nazov", "ID", {New ColumnInfo("Názov", NameOf(ItemRP.Nazov)),
+                                                                    New ColumnInfo("Id", NameOf(ItemRP.ID))})
 
         ' The lookup offers only document types whose Kod equals 203.
         Dim DokladTypArray As New Fw.Data.XPCollectionSun(EditUnitOfWork, GetType(Data.tDokladTyp), CO.CriteriaOperator.Parse(String.Format("{0} = ?", NameOf(Data.tDokladTyp.Kod)), 203))
@@ -79,7 +79,7 @@ Partial Public Class EditRegPokladnica
         ' The groups panel is a child of the departments panel, so it shows DepartmentySkupiny of
         ' the department selected there.
         UPanelGridDepartmenty.InitAsChildEdit(EditRP, NameOf(EditRP.Departmenty),GetType( EditDepartment), AplikaciaWin, True)
-        UPanelGridSkupiny.InitAsChildPanel(UPanelGridDepartmenty, NameOf(EditDepartment.DepartmentySkupiny), Nothing, AplikaciaWin)
+        UPanelGridSkupiny.InitAsChildPanel(UPanelGridDepartmenty, NameOf(tDepartment.DepartmentySkupiny), Nothing, AplikaciaWin)
 
 
         UPanelGridRpKarta1.DC_Postfix = "RP_VK"
@@ -155,7 +155,7 @@ Partial Public Class EditRegPokladnica
 
         ' A shop with null PointsOfSale adds nothing. Two shops with 2 and 1 points give 3 items,
         ' keyed by point Id.
-        Dim lItemsAll = list.shops.SelectMany(Function(s) If(s.PointsOfSale, New List(Of Data.FiskalProPortalAPI.PointOfSale)()).Select(Function(p) New jj(Of Integer, String)(p.Id, p.DisplayText))).ToList()
+        Dim lItemsAll = list.shops.SelectMany(Function(s) If(s.PointsOfSale, New List(Of Data.FiskalProPortalAPI.PointOfSale)()).Select(Function(p) New jj(Of Integer, String)(p.Id, p.name))).ToList()
 
         checkedComboBox.Properties.DataSource = lItemsAll
         checkedComboBox.Properties.DisplayMember = "DisplayText"

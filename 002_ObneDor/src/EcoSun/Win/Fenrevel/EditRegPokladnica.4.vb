@@ -273,7 +273,7 @@ Partial Public Class EditRegPokladnica
                 End If
                 ' The VAT group must match the card's rate exactly; no match gives 0, which skips
                 ' the card below and logs it.
-                Dim danovaHladina = (From d In danoveHladiny Where d.ratePercent = lKarta.SadzbaDPH Select d.id).FirstOrDefault()
+                Dim danovaHladina = (From d In danoveHladiny Where d.vatRate = lKarta.DphSadzba?.Percento Select d.id).FirstOrDefault()
                 Dim jednotka As ItemInfo
                 Dim lMernaJednotka As String = String.Empty
                 ' A card with no unit is sent as "ks"; a unit code the register does not know
@@ -379,7 +379,7 @@ Partial Public Class EditRegPokladnica
             Return 0
         End If
         For Each d As tDepartment In EditRP.Departmenty
-            Dim skupiny = From x In d.DepartmentySkupiny.Cast(Of tDepartmentSkupina) Where x.KartaSkupina.Oid = karta.Katalog.KartaSkupina.Oid
+            Dim skupiny = From x In d.DepartmentySkupiny.Cast(Of tDepartmentSkupina) Where x.TovarovaSkupina.Oid = karta.Katalog.KartaSkupina.Oid
             Dim ExistsSkupina = skupiny.Any()
             If ExistsSkupina Then
                 Return d.ID

@@ -67,7 +67,7 @@ Namespace EcoSun.Win.Fenrevel
                         ' The register tax level is matched by name to the VAT rate's Popis. With
                         ' no match, FirstOrDefault yields 0, and the card is skipped at the check
                         ' below.
-                        lPLUNumber = (From d In lZoznamDanovychHladin Where d.Name = lKarta.Katalog.TovDphSadzba.Popis Select d.ID).FirstOrDefault
+                        lPLUNumber = (From d In lZoznamDanovychHladin Where d.Name = lKarta.Katalog.DphSadzba.LogString Select d.ID).FirstOrDefault
 
                         Dim lMJ As New ItemInfo
                         lMJ.Name = String.Empty
@@ -194,7 +194,7 @@ Namespace EcoSun.Win.Fenrevel
 
             SetLabelInfo()
             ' This cast only succeeds when rp is an Elcom.RpFiskalPro.
-            Dim lFP As Elcom.RpFiskalPro = CType(rp, Elcom.RpFiskalPro)
+            Dim lFP As RpFiskalPro = CType(rp, RpFiskalPro)
             Dim lDocs As New DocumentListItemModel()
             Dim lResult = lFP.GetRpDokumenty(EditRP, lDatum, lDocs)
 
@@ -206,7 +206,7 @@ Namespace EcoSun.Win.Fenrevel
 
                     ' Only invoices and credit notes become paragons; all other document types are
                     ' skipped.
-                    If Not (itm.documentType = eDocumentType._POKLADNIANDOKLAD_INVOICE_ Or itm.documentType = eDocumentType.__POKLADNIANDOKLAD_CREDITNOTE) Then
+                    If Not (itm.documentType = eDocumentType.Predaj Or itm.documentType = eDocumentType.PredajNávratStorno) Then
                         Continue For
                     End If
                     lFP.VytvorParagon(itm, EditRP, xPCollectionSunDoklady, lShops)
@@ -246,7 +246,7 @@ Namespace EcoSun.Win.Fenrevel
                             ' Takes the first PLU with this number. The item was projected from
                             ' the same list, so a match always exists.
                             Dim lPLU = lZoznamPLU.FirstOrDefault(Function(p) p.NUMBER = vRpPolozka.PLU)
-                            Dim lDanovaHladina = lZoznamDanovychHladin.FirstOrDefault(Function(p) p.ID = lPLU.VAT)
+                            Dim lDanovaHladina = lZoznamDanovychHladin.FirstOrDefault(Function(p) p.ID = lPLU.TAXRATE)
                             Dim lDanovaSadzba As Decimal
                             If lDanovaHladina Is Nothing Then
                                 lDanovaSadzba = CType(0, Decimal)

@@ -56,7 +56,7 @@ Partial Public Class EditRegPokladnica
 
             ' Derives the price without VAT from the VAT-inclusive register price, using row
             ' rounding and the global sales-price rounding setting.
-            PrepoctyOasis.VypocitajCenyZhora(lPolozka.CenaBezDph, lPolozka.CenaDph, lPolozka.DphSadzba, eCharakterCeny.Radova, AplikaciaData.Nastavenia.GlobalOasis.ZaokruhleniePredajnychCien, False)
+            PrepoctyOasis.VypocitajCenyZhora(lPolozka.CenaBezDph, lPolozka.CenaDph, lPolozka.DphSadzba, eCharakterCeny.Maloobchodná, AplikaciaData.Nastavenia.GlobalOasis.ZaokruhleniePredajnychCien, False)
         Next
 
         Return lDokad

@@ -201,7 +201,7 @@ Public Class RpFiskalPro
         Return result
     End Function
 
-    Friend Function SetRP_PLUs(lRP As tRP, lPluList As List(Of PLU), ByRef lLogResult As List(Of PLU_RecordState)) As eCommunicationState
+    Friend Function SetRP_PLUs(lRP As tRP, lPluList As List(Of PLU), ByRef lLogResult As List(Of PLU_RecordState)) As eCommunicationState Implements IRp.SetRP_PLUs
         Return eCommunicationState.ConnectionFailed
     End Function
 
@@ -416,8 +416,8 @@ Public Class RpFiskalPro
         Else
             paragon.DKP = doklad.serialNumber
         End If
-        paragon.TypHlavicky = tParagon.eTypHlavicky.A
-        paragon.Povod = tParagon.ePovod.tFiskalProPortal
+        paragon.TypHlavicky = tParagon.eTypHlavicky.Normalna
+        paragon.Povod = tParagon.ePovod.FiskalPro
         For Each item In doklad.items
             VytvorPolozkuParagonu(editRP, paragon, item)
         Next
@@ -534,14 +534,14 @@ Public Class RpFiskalPro
         For Each itemPay In doklad.payments
             Dim platba As New tPlatba(uow)
             platba.Datum = doklad.date
-            platba.DruhPlatby = tPlatba.eDruhPlatby.Trzba
+            platba.DruhPlatby = tPlatba.eDruhPlatby.Normalna
             Dim druhPlatidla As eDruhPlatidla = eDruhPlatidla.Hotovost
             ' Payment type 1 maps to cash. Every other portal type maps to ZCK.
             Select Case itemPay.paymentTypeId
                 Case 1
                     druhPlatidla = eDruhPlatidla.Hotovost
                 Case Else
-                    druhPlatidla = eDruhPlatidla.ZCK
+                    druhPlatidla = eDruhPlatidla.Poukazka
             End Select
 
             platba.Platidlo = New XPQuery(Of tDruhPlatidla)(uow).
@@ -760,7 +760,7 @@ Public Class RpFiskalPro
         For Each itemZol In ZoznamPlatidiel.OrderBy(Function(x) x.Key.Druh)
             If itemZol.Value <> 0 Then
                 Dim oSaldoPol As tSaldoPol
-                oSaldoPol = VratFakturaSaldoPridatPolozka(Hlavicka, Hlavicka.Saldo, ZoznamPlatidiel, eSaldoPolTyp.Pohladavka, itemZol.Key, itemZol.Value, False)
+                oSaldoPol = VratFakturaSaldoPridatPolozka(Hlavicka, Hlavicka.Saldo, ZoznamPlatidiel, eSaldoPolTyp.Predpis, itemZol.Key, itemZol.Value, False)
                 Hlavicka.Saldo.Polozky.Add(oSaldoPol)
                 ' The first receivable line becomes the header's Predpis unless a live one already
                 ' exists.
@@ -771,7 +771,7 @@ Public Class RpFiskalPro
         Next
         For Each itemZol In ZoznamPlatidiel.OrderBy(Function(x) x.Key.Druh)
             If itemZol.Value <> 0 Then
-                Hlavicka.Saldo.Polozky.Add(VratFakturaSaldoPridatPolozka(Hlavicka, Hlavicka.Saldo, ZoznamPlatidiel, eSaldoPolTyp.Uhrada, itemZol.Key, itemZol.Value, False))
+                Hlavicka.Saldo.Polozky.Add(VratFakturaSaldoPridatPolozka(Hlavicka, Hlavicka.Saldo, ZoznamPlatidiel, eSaldoPolTyp.Úhrada, itemZol.Key, itemZol.Value, False))
             End If
         Next
         ' Ak v hladani dopadov do DaP nenasiel nic pridaj nulovu hotovost
@@ -779,12 +779,12 @@ Public Class RpFiskalPro
             If ADE.Licencie.AppJU Then
                 lPD = Hlavicka.Typ.AgendaPenaznyDennik
                 If lPD IsNot Nothing Then
-                    Hlavicka.Saldo.Polozky.Add(VratFakturaSaldoPridatPolozka(Hlavicka, Hlavicka.Saldo, ZoznamPlatidiel, eSaldoPolTyp.Uhrada, New PlatidloDruhUcet With {.Druh = eDruhPlatidla.Hotovost, .PohybClenenie = Nothing}, 0, False))
+                    Hlavicka.Saldo.Polozky.Add(VratFakturaSaldoPridatPolozka(Hlavicka, Hlavicka.Saldo, ZoznamPlatidiel, eSaldoPolTyp.Úhrada, New PlatidloDruhUcet With {.Druh = eDruhPlatidla.Hotovost, .PohybClenenie = Nothing}, 0, False))
                 End If
             Else
                 lPokladna = Hlavicka.Typ.Pokladna
                 If lPokladna IsNot Nothing Then
-                    Hlavicka.Saldo.Polozky.Add(VratFakturaSaldoPridatPolozka(Hlavicka, Hlavicka.Saldo, ZoznamPlatidiel, eSaldoPolTyp.Uhrada, New PlatidloDruhUcet With {.Druh = eDruhPlatidla.Hotovost, .Ucet = lPokladna.Ucet}, 0, False))
+                    Hlavicka.Saldo.Polozky.Add(VratFakturaSaldoPridatPolozka(Hlavicka, Hlavicka.Saldo, ZoznamPlatidiel, eSaldoPolTyp.Úhrada, New PlatidloDruhUcet With {.Druh = eDruhPlatidla.Hotovost, .Ucet = lPokladna.Ucet}, 0, False))
                 End If
             End If
         End If
@@ -866,17 +866,17 @@ Public Class RpFiskalPro
         SaldoUhrada.Poznamka = Platidlo.Druh.ToString
         SaldoUhrada.CisloDokladu = Hlavicka.Saldo.CisloDokladu
         ' Only cash payment lines are marked ZauctUhr.
-        SaldoUhrada.ZauctUhr = SaldoTyp = eSaldoPolTyp.Uhrada And Platidlo.Druh = eDruhPlatidla.Hotovost And (Not HotovostnaUhrada)
+        SaldoUhrada.ZauctUhr = SaldoTyp = eSaldoPolTyp.Úhrada And Platidlo.Druh = eDruhPlatidla.Hotovost And (Not HotovostnaUhrada)
         SaldoUhrada.UctovaneInde = True
         ' Terminal maps to CashBack and voucher card to VoucherKarta_3. Every other tender, cash
         ' included, gets Platobna_Karta.
         Select Case Platidlo.Druh
-            Case eDruhPlatidla.Terminal
+            Case eDruhPlatidla.PlatobnaKarta
                 SaldoUhrada.FormaUhrady = eFormaUhrady.CashBack
             Case eDruhPlatidla.VoucherKarta
                 SaldoUhrada.FormaUhrady = eFormaUhrady.VoucherKarta_3
             Case Else
-                SaldoUhrada.FormaUhrady = eFormaUhrady.Platobna_Karta
+                SaldoUhrada.FormaUhrady = eFormaUhrady.PlatobnaKarta
         End Select
         SaldoUhrada.DruhPlatidla = Platidlo.Druh
         If ADE.Licencie.AppJU Then
@@ -889,23 +889,23 @@ Public Class RpFiskalPro
             End If
         End If
         Select Case SaldoTyp
-            Case eSaldoPolTyp.Pohladavka
+            Case eSaldoPolTyp.Predpis
                 SaldoUhrada.Ucet = VratXPObjectFromUnit(Of tUcetAnalytika)(Hlavicka.Ucet, SaldoUhrada.Uow)
                 SaldoUhrada.Predpis = Suma
-            Case eSaldoPolTyp.Uhrada
+            Case eSaldoPolTyp.Úhrada
                 SaldoUhrada.Ucet = VratXPObjectFromUnit(Of tUcetAnalytika)(Platidlo.Ucet, SaldoUhrada.Uow)
                 SaldoUhrada.Uhrada = Suma
         End Select
         ' With the AppJU license, every payment line gets a cash-journal entry, whatever the
         ' tender. Without it, only cash payment lines get a cash document.
         If ADE.Licencie.AppJU Then
-            If lPD IsNot Nothing AndAlso SaldoTyp = eSaldoPolTyp.Uhrada Then
+            If lPD IsNot Nothing AndAlso SaldoTyp = eSaldoPolTyp.Úhrada Then
                 ' The HotovostnaUhrada argument here is true only for cash. This decides the sign,
                 ' date and note of the journal entry.
                 SaldoUhrada.OidPenaznyDennikPol = VratFakturaSaldoPridatPokladnicnyDokladJU(Hlavicka, lPD, ZoznamPlatby, Saldo, SaldoUhrada, Suma, Platidlo.Druh = eDruhPlatidla.Hotovost, Platidlo)
             End If
         Else
-            If lPokladna IsNot Nothing AndAlso SaldoTyp = eSaldoPolTyp.Uhrada AndAlso
+            If lPokladna IsNot Nothing AndAlso SaldoTyp = eSaldoPolTyp.Úhrada AndAlso
                 Platidlo.Druh = eDruhPlatidla.Hotovost Then
                 SaldoUhrada.OidPokladnicnyDokladPol = VratFakturaSaldoPridatPokladnicnyDoklad(Hlavicka, lPokladna, ZoznamPlatby, Saldo, SaldoUhrada, Suma, HotovostnaUhrada)
             End If
@@ -935,7 +935,7 @@ Public Class RpFiskalPro
         PD = New tPokladnicnyDoklad(Saldo.Uow)
         PD.Pokladna = Pokladna
         PD.Datum = If(Not HotovostnaUhrada, Hlavicka.Datum, Now)
-        PD.DruhDokladu = PD.Pokladna.PrijemDruhDokladu : PD.PV = ePoklPohyb.Prijem : PD.Zaradeny = False : PD.Zauct = True : PD.UctovaneInde = True
+        PD.DruhDokladu = PD.Pokladna.PrijemDruhDokladu : PD.PV = ePoklPohyb.Príjem : PD.Zaradeny = False : PD.Zauct = True : PD.UctovaneInde = True
         For Each itemZol In ZoznamPlatby.OrderBy(Function(x) x.Key.Druh)
             If itemZol.Key.Ucet Is Nothing Then
                 DetailPlatby &= $"{itemZol.Key.Druh} = {itemZol.Value.ToCurrency}{vbCrLf}"
@@ -988,7 +988,7 @@ Public Class RpFiskalPro
         ' the header date.
         PD.Datum = If(Not HotovostnaUhrada, Hlavicka.Datum, Now)
         PD.DruhDokladu = PD.AgendaDennik.PrijemDruhDokladu
-        PD.PV = ePoklPohyb.Prijem
+        PD.PV = ePoklPohyb.Príjem
         For Each itemZol In ZoznamPlatby.OrderBy(Function(x) x.Key.Druh)
             If itemZol.Key.PohybClenenie Is Nothing Then
                 DetailPlatby &= $"{itemZol.Key.Druh} = {itemZol.Value.ToCurrency}{vbCrLf}"
@@ -1013,7 +1013,7 @@ Public Class RpFiskalPro
         ' movement.
         If Platidlo.PohybClenenie Is Nothing And Not HotovostnaUhrada Then
             PDP.PohybClenenie = New XPQuery(Of tPohybCleneniePenaznyDennik)(Pokladna.Uow).
-                FirstOrDefault(Function(p) CType(p.PrijemVydaj, Integer) = tPD_Prijem_Vydaj.PokladnicnyPrevodVDome)
+                FirstOrDefault(Function(p) CType(p.PrijemVydaj, Integer) = eJUprijmyVydavky.PrevodymMedzipokladn)
         End If
 
         ' Non-cash tenders go in with a negative amount that offsets the takings. Example: a card
@@ -1034,7 +1034,7 @@ Public Class RpFiskalPro
         ' The payee name is cut to the column's maximum size.
         If Not String.IsNullOrEmpty(Hlavicka.Organizacia?.Nazov) Then PDP.Komu = Left(Hlavicka.Organizacia.Nazov, ADE.GetMaxPropertySize(GetType(tPenaznyDennik), "Komu", False))
         If HotovostnaUhrada = False Then
-            PDP.UplatnenieDPH = eJuUplatnenieDPH.OdpoctyDPH
+            PDP.UplatnenieDPH = eJuUplatnenieDPH.Uplatniť
         End If
 
         If HotovostnaUhrada Then ' Pokladna sa ratala do FA lebo zaplatilo to hotovostou pri prevzati tovaru
@@ -1055,9 +1055,9 @@ Public Class RpFiskalPro
     ''' setting allows it. Terminal uses the opposite setting, "do not create".
     ''' </summary>
     Private Sub FakturaSaldoPridatPlatidla(Hlavicka As tDoklad, ZoznamPlatby As Dictionary(Of PlatidloDruhUcet, Decimal))
-        If ZoznamPlatby.Where(Function(x) x.Key.Druh = eDruhPlatidla.Terminal).Sum(Function(x) x.Value) <> 0 Then FakturaSaldoPridatPlatidloTerminal(Hlavicka, ZoznamPlatby)
+        If ZoznamPlatby.Where(Function(x) x.Key.Druh = eDruhPlatidla.PlatobnaKarta).Sum(Function(x) x.Value) <> 0 Then FakturaSaldoPridatPlatidloTerminal(Hlavicka, ZoznamPlatby)
         If ZoznamPlatby.Where(Function(x) x.Key.Druh = eDruhPlatidla.Hotovost).Sum(Function(x) x.Value) <> 0 Then FakturaSaldoPridatPlatidloHotovost(Hlavicka, ZoznamPlatby)
-        If ZoznamPlatby.Where(Function(x) x.Key.Druh = eDruhPlatidla.ZCK).Sum(Function(x) x.Value) <> 0 Then FakturaSaldoPridatPlatidloPoukazka(Hlavicka, ZoznamPlatby)
+        If ZoznamPlatby.Where(Function(x) x.Key.Druh = eDruhPlatidla.Poukazka).Sum(Function(x) x.Value) <> 0 Then FakturaSaldoPridatPlatidloPoukazka(Hlavicka, ZoznamPlatby)
         If ZoznamPlatby.Where(Function(x) x.Key.Druh = eDruhPlatidla.Kupon).Sum(Function(x) x.Value) <> 0 Then FakturaSaldoPridatPlatidloKupon(Hlavicka, ZoznamPlatby)
         If ZoznamPlatby.Where(Function(x) x.Key.Druh = eDruhPlatidla.Gastrolistok).Sum(Function(x) x.Value) <> 0 Then FakturaSaldoPridatPlatidloGastroListok(Hlavicka, ZoznamPlatby)
     End Sub
@@ -1066,7 +1066,7 @@ Public Class RpFiskalPro
         If Hlavicka.AplikaciaDataEcoSun.Nastavenia.PocitacShop.VSaldeNevytvaratPohladavkuNaPlatobnyTerminal = True Then
             Exit Sub
         End If
-        Dim platidlo As eDruhPlatidla = eDruhPlatidla.Terminal
+        Dim platidlo As eDruhPlatidla = eDruhPlatidla.PlatobnaKarta
         FakturaSaldoPridatPlatidlo(Hlavicka, ZoznamPlatby, platidlo)
     End Sub
     Private Sub FakturaSaldoPridatPlatidloHotovost(Hlavicka As tDoklad, ZoznamPlatby As Dictionary(Of PlatidloDruhUcet, Decimal))
@@ -1078,7 +1078,7 @@ Public Class RpFiskalPro
     End Sub
     Private Sub FakturaSaldoPridatPlatidloPoukazka(Hlavicka As tDoklad, ZoznamPlatby As Dictionary(Of PlatidloDruhUcet, Decimal))
         If Hlavicka.AplikaciaDataEcoSun.Nastavenia.PocitacShop.VSaldeVytvaratPohladavkuNaPoukazku = True Then
-            Dim platidlo As eDruhPlatidla = eDruhPlatidla.ZCK
+            Dim platidlo As eDruhPlatidla = eDruhPlatidla.Poukazka
             FakturaSaldoPridatPlatidlo(Hlavicka, ZoznamPlatby, platidlo)
         End If
     End Sub
@@ -1132,12 +1132,12 @@ Public Class RpFiskalPro
             SaldoUhrada.OidZdroj = Hlavicka.Oid
             SaldoUhrada.Tabulka = Hlavicka.GetType().ToString
             SaldoUhrada.RokZdroja = CType(Hlavicka.AplikaciaDataEcoSun, AplikaciaDataEcosun).ROT.AppRok.Rok
-            SaldoUhrada.Typ = eSaldoPolTyp.Pohladavka
+            SaldoUhrada.Typ = eSaldoPolTyp.Predpis
             SaldoUhrada.Datum = Hlavicka.Datum
             SaldoUhrada.CisloDokladu = CisloDokladu
             SaldoUhrada.Poznamka = platidlo.ToString
             SaldoUhrada.Predpis = itemPlatby.Value
-            SaldoUhrada.FormaUhrady = eFormaUhrady.Nedefinovany
+            SaldoUhrada.FormaUhrady = eFormaUhrady.Nedefinovane
             SaldoUhrada.Ucet = VratXPObjectFromUnit(Of tUcetAnalytika)(itemPlatby.Key.Ucet, SaldoUhrada.Uow)
             SaldoUhrada.DruhPlatidla = platidlo
             ' The saldo account ends up as the account of the last matching tender group.

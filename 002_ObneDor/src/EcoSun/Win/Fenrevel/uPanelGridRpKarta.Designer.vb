@@ -33,7 +33,7 @@ Partial Class uPanelGridRpKarta
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.Resources.ComponentResourceManager = New System.Resources.ComponentResourceManager(GetType(uPanelGridRpKarta))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(uPanelGridRpKarta))
         Me.BarIOERP = New DevExpress.XtraBars.Bar()
         Me.BarButtonItemAllToRP = New DevExpress.XtraBars.BarButtonItem()
         Me.BarButtonItemXToRP = New DevExpress.XtraBars.BarButtonItem()
