@@ -134,6 +134,9 @@ Public Class EcosunXmlBase
         Export_OzaceneX
         <Description("Export - označené V")>
         Export_OzaceneV
+        ' s18d: the other version's delivery-note export 002's EcosunXmlExportImportForm names (free value in the export block)
+        <Description("Export - dodacie listy")>
+        Export_DodaciListy = 16
 
 #Region "IMPORT"
         ''' <summary>
@@ -153,6 +156,11 @@ Public Class EcosunXmlBase
         ''' Zero is the default value of the enum, so an operation that was never set is rejected by
         ''' Validacia.
         ''' </summary>
+        ' s18d: the other version's mode of 002's EcosunXmlExportImportForm that takes the selected rows of the open
+        ' document windows as the documents to process
+        <Description("Doklady z otvorených formulárov (aktuálne/označené)")>
+        PreImportDokladovZaplnajDoStructurZOpenFormu = 30
+
         <Description("Neurčený")>
         Neurceny = 0
     End Enum

@@ -19,7 +19,7 @@ Partial Public Class EcosunXmlExportImportForm : Inherits Fw.Win.bXtraForm
 
     'pri import sa nastaví podprečinok s importovanými súbormi aby ich následne uploadol do databázy
 
-    Private Property ZoznamSuborovPreImport As New List(Of (String, String))
+    Private Property ZoznamSuborovPreImport As New List(Of (Priecinok As String, Subor As String))
 
     'pri exporte si export načíta zoznam súborov, vytvorí XMLka a následne ich telom premapuje, zábastpí a uploadne
 
