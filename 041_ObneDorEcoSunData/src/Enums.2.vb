@@ -271,6 +271,9 @@ Public Enum eFormaUhrady
     ' s18e: payment forms 002's ImportIneCsvOBRAREL sets (bank transfer; the proforma code IP)
     <System.ComponentModel.Browsable(False)> Prevod = PP
     <System.ComponentModel.Browsable(False)> Iktura_Proforma = 1850
+    ' s18d: forms of payment of the other version 002's RpFiskalPro gives terminal and voucher-card tenders
+    <System.ComponentModel.Browsable(False)> CashBack = 174
+    <System.ComponentModel.Browsable(False)> VoucherKarta_3 = 175
 End Enum
 Public Enum eFormaUhradyOrg
     ''' <summary>
@@ -544,6 +547,8 @@ Public Enum eDruhPlatidla
     <System.ComponentModel.Browsable(False)> Sklad = 92
     ' s18c: the other version's bank-transfer tender 002's ShopUzavierkaDenna takes out of the data total before comparing with the printer
     <Description("Prevod")> <System.ComponentModel.Browsable(False)> Prevod = 93
+    ' s18d: the other version's voucher-card tender 002's RpFiskalPro gives its own form of payment
+    <System.ComponentModel.Browsable(False)> VoucherKarta = 93
 End Enum
 
 Public Enum eEshopStavProduktu

@@ -70,4 +70,6 @@ Public Enum eZdrojOBJD
     <System.ComponentModel.Browsable(False)> PredchOdober = 187
     ' s18e: the source 002's ImportIneCsvOBRAREL marks its imported orders with
     <System.ComponentModel.Browsable(False)> XMLShop = 1850
+    ' s18d: the other version's source of a document made from received sales (002 RpFiskalPro)
+    <System.ComponentModel.Browsable(False)> Prijem = 190
 End Enum
