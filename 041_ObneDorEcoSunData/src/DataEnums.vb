@@ -611,11 +611,11 @@ Public Enum eCenoveHladiny
     ' s18c: the internal level 002 EditShopZakaznickaKartaTyp always removes from a card type's price choices
     <Browsable(False)> <Description("Interná")> Interna = 77
     ' s18d: levels of the other version that 002's register window (EditRegPokladnica) takes out of its price list
-    <Browsable(False)> <Description("PZ bez DPH")> PZBezDph = 74
-    <Browsable(False)> <Description("PZ s DPH")> PZSDph = 75
-    <Browsable(False)> <Description("PZ poznámka")> PZPoznamka = 76
-    <Browsable(False)> <Description("PZ prodejka")> PZProdejka = 77
-    <Browsable(False)> <Description("Vlastná cena")> ownPrice = 78
+    <Browsable(False)> <Description("PZ bez DPH")> PZBezDph = 79
+    <Browsable(False)> <Description("PZ s DPH")> PZSDph = 80
+    <Browsable(False)> <Description("PZ poznámka")> PZPoznamka = 81
+    <Browsable(False)> <Description("PZ prodejka")> PZProdejka = 82
+    <Browsable(False)> <Description("Vlastná cena")> ownPrice = 83
 End Enum
 
 Public Enum eCharakterPolozky 'Fenrevel_PolozkyDokladu

@@ -548,7 +548,7 @@ Public Enum eDruhPlatidla
     ' s18c: the other version's bank-transfer tender 002's ShopUzavierkaDenna takes out of the data total before comparing with the printer
     <Description("Prevod")> <System.ComponentModel.Browsable(False)> Prevod = 93
     ' s18d: the other version's voucher-card tender 002's RpFiskalPro gives its own form of payment
-    <System.ComponentModel.Browsable(False)> VoucherKarta = 93
+    <System.ComponentModel.Browsable(False)> VoucherKarta = 94
 End Enum
 
 Public Enum eEshopStavProduktu

@@ -1242,7 +1242,7 @@ Public Enum eTypKarty
     <System.ComponentModel.Browsable(False)> Skladova = Tovar ' s18f: 002 ImportIneXmlMelneRio, ImportIneXml_ISPadmin, ImportIneXml_OrionOD (other version's names)
     <System.ComponentModel.Browsable(False)> Sklad = Tovar
     <System.ComponentModel.Browsable(False)> MaterialOv = Materiál
-    <System.ComponentModel.Browsable(False)> Zaloha = 185 ' s18f: the other data version's advance (deposit) card 002's ImportIneXml_LorvezoFa creates; a value of its own
+    <System.ComponentModel.Browsable(False)> Zaloha = 190 ' s18f: the other data version's advance (deposit) card 002's ImportIneXml_LorvezoFa creates; a value of its own
     Sada = 31
     ' s13g002f: names of the other data version the document windows (002, issue 23) use
     <System.ComponentModel.Browsable(False)> RegistrovanyTovar = 40
