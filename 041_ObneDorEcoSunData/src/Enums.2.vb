@@ -618,6 +618,7 @@ Public Enum eDnsPostavenieOsoby
     Platitel = 1
     Exporter = 2
     OsobaPodlaPar11 = 3
+    TuzemskaOsoba = 4
 End Enum
 
 Public Enum eDochadzkaDruh

@@ -165,7 +165,7 @@ Public Class EditDnsVykaz
             End If
 
             ' The Null member means nothing has been selected.
-            If .PostavenieOsoby = eDnsPostavenieOsoby.Null OrElse .DruhPriznania = eDnsDruhPriznania.Null Then
+            If .PostavenieOsoby = eDnsPostavenieOsoby.Neurcene OrElse .DruhPriznania = eDnsDruhPriznania.Neurcene Then
                 ObneDor.Fw.Win.Info.Vystraha("Vyberte postavenie osoby a druh priznania.")
                 Return False
             End If

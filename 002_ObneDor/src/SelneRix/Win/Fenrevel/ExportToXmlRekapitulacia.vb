@@ -163,7 +163,7 @@ Public Class ExportToXmlRekapitulacia
 
         v_Pomocna_ret = lPovodneZnaky
 
-        ZnakyBezDiakritiky = Retazce.ChrTran(v_Pomocna_ret, retAZCE, nahRAZA)
+        ZnakyBezDiakritiky = Fw.Base.Retazce.ChrTran(v_Pomocna_ret, retAZCE, nahRAZA)
     End Function
 End Class
 End Namespace

@@ -80,23 +80,23 @@ Public Class PrepocetCienDokladovPI
             ' Every scope hides all inputs first, so only Obdobie and Rozsahdatumov show extra
             ' fields.
             Select Case akaHodnota
-                Case eRozsahPredkontacie.Obdobie
+                Case eRozsahPredkontacie.ZaObdobie
                     Me.LayoutControlItemObdobie.ContentVisible = True
-                Case eRozsahPredkontacie.OznX
+                Case eRozsahPredkontacie.OznacX
 
-                Case eRozsahPredkontacie.OznV
+                Case eRozsahPredkontacie.OznaxV
 
                 Case eRozsahPredkontacie.Rozsahdatumov
                     Me.LayoutControlItemDateOd.ContentVisible = True
                     Me.SimpleLabelItem1.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                     Me.LayoutControlItemDateDo.ContentVisible = True
-                Case eRozsahPredkontacie.AllKnihByDokl
+                Case eRozsahPredkontacie.Vsetky
 
             End Select
         End If
     End Sub
     Private Sub BRadioGroup1_EditValueChanged(sender As Object, e As System.EventArgs) Handles BRadioGroupRozsah.EditValueChanged
-        Me.ZmenRozsahPredkontacie(CType(Me.BRadioGroupRozsah.EditValue, ObneDor.SelneRix.Data.HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie))
+        Me.ZmenRozsahPredkontacie(CType(Me.BRadioGroupRozsah.EditValue, ObneDor.EcoSun.Data.HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie))
     End Sub
 
     Private Sub GenerAutoPredkontacii_Load(sender As Object, e As System.EventArgs) Handles Me.Load
@@ -114,7 +114,7 @@ Public Class PrepocetCienDokladovPI
             Me.BDateEditDo.EditValue = Me.AplikaciaData.ROT.AppRok.KoniecObdobia(Me.AplikaciaData.ROT.Obdobie)
         End If
         Me.loadovane = True
-        Me.ZmenRozsahPredkontacie(CType(Me.BRadioGroupRozsah.EditValue, ObneDor.SelneRix.Data.HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie))
+        Me.ZmenRozsahPredkontacie(CType(Me.BRadioGroupRozsah.EditValue, ObneDor.EcoSun.Data.HromadnaPredkontaciaOasisHelper.eRozsahPredkontacie))
     End Sub
 
     Private Sub BSimpleButtonKoniec_Click(sender As System.Object, e As System.EventArgs) Handles BSimpleButtonKoniec.Click
@@ -128,16 +128,16 @@ Public Class PrepocetCienDokladovPI
 
         If Me.dxValidationProvider1.ValidateEx Then
             ' Each branch materialises its query with ToList before any item is changed.
-            Dim zoznamDokladov As New List(Of ObneDor.SelneRix.Data.tDokladVI)
+            Dim zoznamDokladov As New List(Of ObneDor.EcoSun.Data.tDokladVI)
             Select Case Me.PrepocetUdaje.RozsahPredkontacie
-                Case eRozsahPredkontacie.Obdobie
+                Case eRozsahPredkontacie.ZaObdobie
                     ' Movement type code 251 matches the filter of the document type lookup.
                     zoznamDokladov = (From d As tDokladVI In New XPQuery(Of tDokladVI)(Me.Uow)
                                      Where d.Typ.TypPohybu.Kod = 251 AndAlso d.ObdobieMesiac = CInt(Me.PrepocetUdaje.Obdobie)).ToList
-                Case eRozsahPredkontacie.OznX
+                Case eRozsahPredkontacie.OznacX
                     zoznamDokladov = (From d As tDokladVI In New XPQuery(Of tDokladVI)(Me.Uow)
                                      Where d.Typ.TypPohybu.Kod = 251 AndAlso d.OznacX = "X").ToList
-                Case eRozsahPredkontacie.OznV
+                Case eRozsahPredkontacie.OznaxV
                     zoznamDokladov = (From d As tDokladVI In New XPQuery(Of tDokladVI)(Me.Uow)
                                          Where d.Typ.TypPohybu.Kod = 251 AndAlso d.OznacVx = "V").ToList
                 Case eRozsahPredkontacie.Rozsahdatumov
@@ -145,7 +145,7 @@ Public Class PrepocetCienDokladovPI
                     ' bounds are inclusive.
                     zoznamDokladov = (From d As tDokladVI In New XPQuery(Of tDokladVI)(Me.Uow)
                                         Where d.Typ.TypPohybu.Kod = 251 AndAlso d.Datum.Date >= Me.PrepocetUdaje.DatumOd.Date AndAlso d.Datum.Date <= Me.PrepocetUdaje.DatumDo.Date).ToList
-                Case eRozsahPredkontacie.AllKnihByDokl
+                Case eRozsahPredkontacie.Vsetky
                     zoznamDokladov = (From d As tDokladVI In New XPQuery(Of tDokladVI)(Me.Uow)
                                 Where d.Typ.TypPohybu.Kod = 251).ToList
             End Select
