@@ -47,7 +47,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         public FieldCollection Fields { get; }
         public void BeginUpdate() => owner.BeginUpdate();
         public void EndUpdate() => owner.EndUpdate();
-        public void AppendText(string text) => owner.AppendText(text ?? "");
+        public void AppendText(string text) { if (owner != null) owner.AppendText(text ?? ""); else ReplacePlain((PlainText ?? "").Length, 0, text ?? ""); }
         public void InsertText(int position, string text) { owner.Select(position, 0); owner.SelectedText = text ?? ""; }
         public void Delete(int start, int length) { owner.Select(start, length); owner.SelectedText = ""; }
         public void LoadDocument(string fileName, DocumentFormat format) { if (server != null) server.LoadDocument(fileName, format); else owner.LoadDocument(fileName, format); }

@@ -21,7 +21,10 @@ namespace DevExpress.XtraRichEdit
         public RichEditControlOptions Options { get; } = new RichEditControlOptions();
         public string RtfText { get; set; }
         public string HtmlText { get => ToHtml(RtfText); set => RtfText = TextToRtf(HtmlToText(value)); }
-        public string Text { get => HtmlToText(HtmlText); set => RtfText = TextToRtf(value); }
+        // s18i: plain text set here is given back as set (line breaks and a trailing one kept) while the RTF it made stands
+        string plainText, plainRtf;
+        string KeptText => plainText != null && ReferenceEquals(RtfText, plainRtf) ? plainText : null;
+        public string Text { get => KeptText ?? HtmlToText(HtmlText); set { RtfText = TextToRtf(value); plainText = value ?? ""; plainRtf = RtfText; } }
         public Document Document => document ?? (document = new Document(this));
         public void Dispose() { }
         public void CreateNewDocument() { RtfText = null; }
@@ -29,7 +32,7 @@ namespace DevExpress.XtraRichEdit
         /// <summary>The content as shown: merged with the current record when merged data is on.</summary>
         internal string ShownRtf => Options.MailMerge.ViewMergedData ? MergeRtf(RtfText, MailMerge.CurrentRecord(Options.MailMerge.DataSource, Options.MailMerge.ActiveRecord)) : RtfText;
         internal string ShownHtml => ToHtml(ShownRtf);
-        internal string ShownText => HtmlToText(ShownHtml);
+        internal string ShownText => (Options.MailMerge.ViewMergedData ? null : KeptText) ?? HtmlToText(ShownHtml);
         internal string MergeRtf(string rtf, object record) => MailMerge.Replace(rtf, true, name =>
         {
             var v = MailMerge.Value(record, name, out var found);

@@ -295,7 +295,7 @@ Namespace EcoSun.Win.Fenrevel
 
 
                             ' Only email addresses marked for delivery notes are used.
-                            Dim email = dlve.Organizacia?.ZoznamCisel(eTypCisla.Email).Cast(Of tKomunikacneCislo).Where(Function(z) z.MailDodaky).Select(Function(z) z.Cislo).ToArray
+                            Dim email = dlve.Organizacia?.ZoznamCisel(eTypCisla.Mail).Cast(Of tKomunikacneCislo).Where(Function(z) z.MailDodaky).Select(Function(z) z.Cislo).ToArray
 
                             If email.Count = 0 Then
                                 Info.ListRiadokPridat(ErrorType.Critical, $"Vygenerovaný DL {dlve.Cislo} sa nepodarilo odoslať - parner nemá žiadnu mailovú adresu na ktorej je bolo zakliknuté ""Na tento mail posielať DL""", "")
@@ -320,7 +320,7 @@ Namespace EcoSun.Win.Fenrevel
                             , Retazce.Rtf2Html(telo) _
                             , eMailyFormatTela.OdstrankovaneHTML _
                             , eMailySposobOdoslania.Elcomm_priamy_Asmtp _
-                            , New IO.FileInfo(pdfCesta))
+                            , {New IO.FileInfo(pdfCesta)})
                                     Dim st As String = String.Join(", ", email)
                                     If vysledokPosli.Item1 Then
                                         dlve.VyrobUdalost(eUdalostZaznamu.Odoslanie, eUdalostZaznamuTyp.Vytlacenie, st)

@@ -260,7 +260,7 @@ Public Class FormTrvaleObjGenerovanieVE
     ''' as a shared prefix. When the new value starts with it, the trimmed remainder is parsed and
     ''' written to BCalcEditDen. This relies on all per-day entries sharing that prefix.
     ''' </summary>
-    Private Sub BLookUpEditSposobVyberuRozsireny_EditValueChanged(sender As Object, e As EventArgs) Handles BLookUpEditSposobVyberuRozsireny.EditValueChanging
+    Private Sub BLookUpEditSposobVyberuRozsireny_EditValueChanged(sender As Object, e As EventArgs) Handles BLookUpEditSposobVyberuRozsireny.EditValueChanging, BLookUpEditSposobVyberuRozsireny.EditValueChanged
         If e IsNot Nothing AndAlso TypeOf e Is DevExpress.XtraEditors.Controls.ChangingEventArgs Then
             Dim nv = (CType(DirectCast(e, DevExpress.XtraEditors.Controls.ChangingEventArgs).NewValue, Object))?.ToString()
             If IsNotEmpty(nv) Then

@@ -35,9 +35,9 @@ Partial Public Class FormGenerovanieUctDavkyFenrevel
             lblPomlckaDatumy.ContentVisible = False
 
             Select Case akaHodnota
-                Case eRozsahGener.Obdobie
+                Case eRozsahGener.ZaObdobie
                     LayoutControlItemObdobie.ContentVisible = True
-                Case eRozsahGener.Datumovy
+                Case eRozsahGener.RozsahDatumov
                     LayoutControlItemDateOd.ContentVisible = True
                     LayoutControlItemDateDo.ContentVisible = True
                     lblPomlckaDatumy.ContentVisible = True
@@ -46,8 +46,8 @@ Partial Public Class FormGenerovanieUctDavkyFenrevel
             LayoutControlItemObdobie3.ContentVisible = False
             LayoutControlItemObdobie4.ContentVisible = False
             Select Case akoZaok
-                Case eGenerZaokRozdiely.Neziadass
-                Case eGenerZaokRozdiely.Ziadass
+                Case eGenerZaokRozdiely.Automaticky
+                Case eGenerZaokRozdiely.NaÚčet
                     LayoutControlItemObdobie3.ContentVisible = True
                     LayoutControlItemObdobie4.ContentVisible = True
             End Select
@@ -55,8 +55,8 @@ Partial Public Class FormGenerovanieUctDavkyFenrevel
             LayoutControlItemObdobie1.ContentVisible = False
             LayoutControlItemObdobie2.ContentVisible = False
             Select Case akoDPh
-                Case eGenerDPH.NaKonciObdobia
-                Case eGenerDPH.VrcMesiacaVydania
+                Case eGenerDPH.ZaObdobie
+                Case eGenerDPH.OznacX
                     LayoutControlItemObdobie1.ContentVisible = True
                     LayoutControlItemObdobie2.ContentVisible = True
             End Select
@@ -65,9 +65,9 @@ Partial Public Class FormGenerovanieUctDavkyFenrevel
             ' shows it again regardless of the stock mode.
             layDatumHromadny.ContentVisible = True
             Select Case akoSklad
-                Case eGenerSkladDoklad.Prijemkove
-                Case eGenerSkladDoklad.Vydajkove
-                Case eGenerSkladDoklad.ZaUCO
+                Case eGenerSkladDoklad.Hromadný
+                Case eGenerSkladDoklad.PoSkladoch
+                Case eGenerSkladDoklad.PoDokladoch
                     layDatumHromadny.ContentVisible = False
             End Select
 

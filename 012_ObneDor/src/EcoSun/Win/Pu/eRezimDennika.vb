@@ -21,6 +21,9 @@ Namespace EcoSun.Win.Pu
         Generovanie_Kontrola = KontrolnaDavka
         Pridavat = KontrolnaDavka
         Kontrola = KontrolnaDavka
+        ' 002 FormGenerovanieUctDavkyFenrevel (SelneRix half): Davky when written, KontrolnaTlac for the preview
+        Davky = VygenerovanaDavka
+        KontrolnaTlac = KontrolnaDavka
         ' 003 GridPamUctovnaDavka: the posting batch's lines, read-only (no branch names it: the last one's filter)
         Kompletny = 5
     End Enum
