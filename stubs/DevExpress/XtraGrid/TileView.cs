@@ -82,14 +82,13 @@ namespace DevExpress.XtraGrid.Views.Tile
     }
 
     /// <summary>The tile of one row: copies of the template elements, filled from the row.</summary>
-    public partial class TileViewItem
+    public partial class TileViewItem : TileItem
     {
-        internal TileViewItem(int rowHandle, IEnumerable<TileViewItemElement> elements) { RowHandle = rowHandle; Elements = elements.ToList(); }
+        internal TileViewItem(int rowHandle, IEnumerable<TileViewItemElement> elements) { RowHandle = rowHandle; Elements.AddRange(elements); }
         public int RowHandle { get; }
-        public List<TileViewItemElement> Elements { get; }
         public Rectangle Bounds { get; internal set; }
         public bool Checked { get; set; }
-        public TileViewItemElement GetElementByName(string name) => Elements.FirstOrDefault(e => e.Name == name);
+        public TileViewItemElement GetElementByName(string name) => Elements.OfType<TileViewItemElement>().FirstOrDefault(e => e.Name == name);
     }
 
     public partial class TileViewItemCustomizeEventArgs : EventArgs
@@ -165,7 +164,7 @@ namespace DevExpress.XtraGrid.Views.Tile
             for (int h = 0; h < RowCount; h++)
             {
                 var item = new TileViewItem(h, TileTemplate.Select(e => e.Copy()));
-                foreach (var e in item.Elements.Where(e => e.Column != null))
+                foreach (var e in item.Elements.OfType<TileViewItemElement>().Where(e => e.Column != null))
                 {
                     var v = GetRowCellValue(h, e.Column);
                     if (v is Image img) e.Image = img;
@@ -248,7 +247,9 @@ namespace DevExpress.XtraGrid.Views.Tile
             void DrawTile(Graphics g, TileViewItem item)
             {
                 var r = item.Bounds;
-                var normal = view.Appearance.ItemNormal;
+                // the tile's own appearance (AppearanceItem, focused state when focused) before the view's
+                var own = item.RowHandle == view.FocusedRowHandle && item.AppearanceItem.Focused.Options.UseBackColor ? item.AppearanceItem.Focused : item.AppearanceItem.Normal;
+                var normal = own.Options.UseBackColor ? own : view.Appearance.ItemNormal;
                 using (var b = new SolidBrush(normal.Options.UseBackColor && !normal.BackColor.IsEmpty ? normal.BackColor : Color.FromArgb(240, 240, 240))) g.FillRectangle(b, r);
                 int x = r.X;
                 foreach (var el in item.Elements.Where(el => el.Visible))
@@ -267,13 +268,13 @@ namespace DevExpress.XtraGrid.Views.Tile
                 if ((border || item.RowHandle == view.FocusedRowHandle) && bc != Color.Transparent)
                     using (var p = new Pen(bc, item.RowHandle == view.FocusedRowHandle ? 2 : 1)) g.DrawRectangle(p, r.X, r.Y, r.Width - 1, r.Height - 1);
             }
-            static Rectangle ElementBounds(TileViewItemElement el, Rectangle tile, ref int x)
+            static Rectangle ElementBounds(TileItemElement el, Rectangle tile, ref int x)
             {
                 if (el.StretchVertical && el.Width > 0) { var s = new Rectangle(x, tile.Y, el.Width, tile.Height); x += el.Width; return s; }
                 var loc = el.TextAlignment == TileItemContentAlignment.Manual ? new Point(tile.X + el.TextLocation.X, tile.Y + el.TextLocation.Y) : new Point(Math.Max(x, tile.X) + 4, tile.Y + 4);
                 return Rectangle.Intersect(tile, new Rectangle(loc, new Size(tile.Right - loc.X, tile.Bottom - loc.Y)));
             }
-            static void DrawImage(Graphics g, TileViewItemElement el, Rectangle tile)
+            static void DrawImage(Graphics g, TileItemElement el, Rectangle tile)
             {
                 var o = el.ImageOptions; var img = el.Image;
                 var size = o.ImageSize.IsEmpty ? img.Size : o.ImageSize;

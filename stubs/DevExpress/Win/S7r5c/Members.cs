@@ -9,7 +9,7 @@ using System.Windows.Forms;
 
 namespace DevExpress.Utils
 {
-    public enum ContextItemPosition { Default, Near, Center, Far }
+    public enum ContextItemPosition { Default, Near, Center, Far, Starts, Ends }
     /// <summary>Where a context button stands over its control (kept as set).</summary>
     public partial class ContextItemAlignmentOptions { public ContextItemPosition Position { get; set; } }
     public partial class ContextItem { public ContextItemAlignmentOptions AlignmentOptions { get; } = new ContextItemAlignmentOptions(); }

@@ -235,7 +235,7 @@ Public Class FormSledovanieObjednavok
             Dim odpfv As tDokladODPFV = CType(TileView1.GetRow(CType(e.DataItem, TileViewItem).RowHandle), tDokladODPFV)
             ' Both the order status enum and the Kanban status are set, so the tile moves to
             ' Ukončená.
-            odpfv.StavOBJ = tDokladOPF.eStavObjednavky.Ukoncenie
+            odpfv.StavOBJ = tDokladOPF.eStavObjednavky.Vybavena
             odpfv.StavOD = (From u In uow.Query(Of tStavOD)() Where u.Popis = ukoncena).FirstOrDefault
             odpfv.AplikacnaLogikaVypnuta = True
 
@@ -636,7 +636,7 @@ Public Class FormSledovanieObjednavok
         ' Users are taken only from items whose catalog entry has an assigned user and TagNum1 >
         ' 0. Each user appears once.
         Dim members As List(Of tUzivatel) = (From o In obj.Polozky Where o.Katalog?.Priradeny IsNot Nothing And o.TagNum1 > 0
-                                             Select o.Katalog.Priradeny).Distinct.ToList
+                                             Select o.Katalog.Priradeny).Distinct.Cast(Of tUzivatel).ToList
 
         For Each member In members
             Dim item As TileViewItemElement = New TileViewItemElement

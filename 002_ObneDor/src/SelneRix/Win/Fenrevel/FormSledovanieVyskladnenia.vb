@@ -42,8 +42,8 @@ Public Class FormSledovanieVyskladnenia
                 _Stlpce = New List(Of String)
                 Dim Zoznam = New XPQuery(Of tKategoriaDokladu)(Uow)
                 _Stlpce.AddRange(Zoznam.
-                    Where(Function(k) k.TypPohybu = eTpoh.FENREVEL_SKLAD_SKLAD_ELCOMM_VE_Vyskladnenie AndAlso k.Kategoria = eKategoriaDokladu._6_Stlpec).
-                    OrderBy(Function(k) k.PoradieRiadku).
+                    Where(Function(k) k.TypPohybu = eTpoh.VE AndAlso k.Kategoria = eKategoriaDokladu.Kat6).
+                    OrderBy(Function(k) k.iPoradieRiadku).
                     Select(Function(k) k.Nazov))
             End If
             Return _Stlpce
@@ -110,8 +110,8 @@ Public Class FormSledovanieVyskladnenia
                                                                                                    NameOf(tKategoriaDokladu.Kategoria),
                                                                                                    NameOf(tKategoriaDokladu.TypPohybu)),
                                                                                             pKategoria,
-                                                                                            eKategoriaDokladu._6_Stlpec,
-                                                                                            eTpoh.FENREVEL_SKLAD_SKLAD_ELCOMM_VE_Vyskladnenie))
+                                                                                            eKategoriaDokladu.Kat6,
+                                                                                            eTpoh.VE))
         If Kategoria Is Nothing Then Return
         Me.UseWaitCursor = True
         pDoklad.Kategoria6 = Kategoria
