@@ -17,7 +17,7 @@ namespace DevExpress.Xpo.Metadata
         readonly ConcurrentDictionary<Type, XPClassInfo> classes = new ConcurrentDictionary<Type, XPClassInfo>();
         public XPClassInfo GetClassInfo(Type classType)
         {
-            var ci = QueryClassInfo(classType);
+            var ci = QueryClassInfo(classType) ?? QueryPlainRowClassInfo(classType);
             if (ci == null) throw new ArgumentException("Type " + classType + " is not a persistent class");
             return ci;
         }
@@ -219,7 +219,7 @@ namespace DevExpress.Xpo.Metadata
         {
             foreach (Attribute a in type.GetCustomAttributes(true)) attributes.Add(a);
             BaseClass = IsFrameworkBase(type.BaseType) ? null : Dictionary.QueryClassInfo(type.BaseType);
-            IsPersistent = !type.IsDefined(typeof(NonPersistentAttribute), false) && !IsFrameworkBase(type);
+            IsPersistent = !PlainRow && !type.IsDefined(typeof(NonPersistentAttribute), false) && !IsFrameworkBase(type);
             var pa = type.GetCustomAttributes(typeof(PersistentAttribute), false).Cast<PersistentAttribute>().FirstOrDefault();
             var mi = type.GetCustomAttributes(typeof(MapInheritanceAttribute), true).Cast<MapInheritanceAttribute>().FirstOrDefault();
             if (pa?.MapTo != null) TableName = pa.MapTo;
@@ -246,7 +246,7 @@ namespace DevExpress.Xpo.Metadata
             }
             KeyProperty = OwnMembers.FirstOrDefault(m => m.IsKey);
             if (KeyProperty == null && typeof(XPObject).IsAssignableFrom(type)) KeyProperty = FindMember("Oid");
-            bool locking = type.GetCustomAttributes(typeof(OptimisticLockingAttribute), true).Cast<OptimisticLockingAttribute>().FirstOrDefault()?.Enabled ?? true;
+            bool locking = type.GetCustomAttributes(typeof(OptimisticLockingAttribute), true).Cast<OptimisticLockingAttribute>().FirstOrDefault()?.Enabled ?? !PlainRow;
             if (locking) { OptimisticLockField = new Helpers.OptimisticLockField(this); OwnMembers.Add(OptimisticLockField); }
             bool deferred = type.GetCustomAttributes(typeof(DeferredDeletionAttribute), true).Cast<DeferredDeletionAttribute>().FirstOrDefault()?.Enabled ?? typeof(XPCustomObject).IsAssignableFrom(type);
             if (deferred) { GCRecordField = new Helpers.GCRecordField(this); OwnMembers.Add(GCRecordField); }
