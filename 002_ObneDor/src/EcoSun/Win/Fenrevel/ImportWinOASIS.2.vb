@@ -57,20 +57,20 @@ Partial Public Class ImportWinOASIS
 
         ' The path is assigned to EditObject before binding, so the path editor opens showing the
         ' stored data folder.
-        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(chkKartyAktualizovat, NameOf(ImportVfpEcosunParametre.KartyAktualizovat), EditObject)
-        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditDoplnUdaje, NameOf(ImportVfpEcosunParametre.KartyDoplnUdaje), EditObject)
+        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(chkKartyAktualizovat, NameOf(EditObject.KartyAktualizovat), EditObject)
+        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditDoplnUdaje, NameOf(EditObject.KartyDoplnUdaje), EditObject)
         ObneDor.Fw.Win.SpolFun.BindXpoTextEdit(BButtonAdresaWinOasis, NameOf(ImportVfpEcosunParametre.Cesta), EditObject, Nothing, True)
-        ObneDor.Fw.Win.SpolFun.BindXpoTextEdit(BTextEditPoslednySklad, NameOf(ImportVfpEcosunParametre.PoslednySklad), EditObject, Nothing, True)
+        ObneDor.Fw.Win.SpolFun.BindXpoTextEdit(BTextEditPoslednySklad, NameOf(EditObject.PoslednySklad), EditObject, Nothing, True)
         ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditLogujLenChyby, NameOf(ImportVfpEcosunParametre.LogujLenChyby), EditObject)
         ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditPokracovatNapriekChybe, NameOf(ImportVfpEcosunParametre.PokracovatNapriekChybe), EditObject)
-        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditAktPolExistDokl, NameOf(ImportVfpEcosunParametre.AktPolExistDokl), EditObject)
-        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditAktUhradExistDokl, NameOf(ImportVfpEcosunParametre.AktUhradyExistDokl), EditObject)
-        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditimpVyrCis, NameOf(ImportVfpEcosunParametre.ImportVyrCis), EditObject)
-        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditImportA_pol, NameOf(ImportVfpEcosunParametre.ImportA_pol), EditObject)
-        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditPocStavy, NameOf(ImportVfpEcosunParametre.ImportPocStavov), EditObject)
-        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditImportBaleni, NameOf(ImportVfpEcosunParametre.ImportBaleni), EditObject)
-        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditImpPoznOrg, NameOf(ImportVfpEcosunParametre.PrepisatPoznamkyOrganizacii), EditObject)
-        ObneDor.Fw.Win.SpolFun.BindXpoTextEdit(BTextEditCisloFaPreImport, NameOf(ImportVfpEcosunParametre.CisloFaPreImport), EditObject, Nothing, True)
+        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditAktPolExistDokl, NameOf(EditObject.AktPolExistDokl), EditObject)
+        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditAktUhradExistDokl, NameOf(EditObject.AktUhradyExistDokl), EditObject)
+        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditimpVyrCis, NameOf(EditObject.ImportVyrCis), EditObject)
+        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditImportA_pol, NameOf(EditObject.ImportA_pol), EditObject)
+        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditPocStavy, NameOf(EditObject.ImportPocStavov), EditObject)
+        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditImportBaleni, NameOf(EditObject.ImportBaleni), EditObject)
+        ObneDor.Fw.Win.SpolFun.BindXpoCheckEdit(BCheckEditImpPoznOrg, NameOf(EditObject.PrepisatPoznamkyOrganizacii), EditObject)
+        ObneDor.Fw.Win.SpolFun.BindXpoTextEdit(BTextEditCisloFaPreImport, NameOf(EditObject.CisloFaPreImport), EditObject, Nothing, True)
         ' These are set after binding, so both flags start True whatever the earlier code left in
         ' them. KartyObrazky has no check box bound here.
         EditObject.KartyObrazky = True

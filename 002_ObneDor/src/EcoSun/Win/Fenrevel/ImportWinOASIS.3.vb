@@ -197,7 +197,7 @@ Partial Public Class ImportWinOASIS
         Dim okVfp As Boolean = CreateImportVfpEcosun("")
         If okVfp Then
             Dim sb As System.Text.StringBuilder
-            sb = PrepoctyPoImporteFENREVEL(AplikaciaData)
+            sb = SpolfunOasis.PrepoctyPoImporteFENREVEL(AplikaciaData)
             vfp.zapisLogoveRiadky(sb.ToString())
             DisposeImportVfpEcosun(okVfp)
         End If

@@ -82,7 +82,7 @@ Namespace EcoSun.Win.Fenrevel
 
                                     ' The back-link from the note to the invoice is set only for
                                     ' the OASpred agenda. Other agendas get only the item's link.
-                                    If dlDoklad.Tpoh = eTpoh.OASpred Then
+                                    If dlDoklad.Tpoh = eTpoh.VE Then
                                         DirectCast(dlDoklad, tDokladVE).ZbernaFa = dok
                                     End If
 
@@ -123,19 +123,19 @@ Namespace EcoSun.Win.Fenrevel
         ''' Na strane ObneDor je tovaromNaOdberZlavy na strane Shopu je to ako typ -> Tovaru na odber So zlavou
         ''' </summary>
         Private Sub BSimpleButtonTovOdberZlavy_Click(sender As Object, e As EventArgs) Handles BSimpleButtonTovOdberZlavy.Click
-            BImportuj(New bButtonImport, ImportVfpFENREVEL.eImportVfpTyp.tovarNaOdberZlavy, Nothing)
+            BImportuj(New bButtonImport, ImportVfpFENREVEL.eVfpFenrevelImport.CisTZ, Nothing)
         End Sub
 
         Private Sub BSimpleButtonPSCBaz_Click(sender As Object, e As EventArgs) Handles BSimpleButtonPSCBaz.Click
-            BImportuj(New bButtonImport, ImportVfpFENREVEL.eImportVfpTyp.baznyPSC, Nothing)
+            BImportuj(New bButtonImport, ImportVfpFENREVEL.eVfpFenrevelImport.PSCBaz, Nothing)
         End Sub
 
         Private Sub BSimpleButtonImportSZ_Click(sender As Object, e As EventArgs) Handles BSimpleButtonImportSZ.Click
-            BImportuj(New bButtonImport, ImportVfpFENREVEL.eImportVfpTyp.sezonnyPSC, Nothing)
+            BImportuj(New bButtonImport, ImportVfpFENREVEL.eVfpFenrevelImport.SZ, Nothing)
         End Sub
 
         Private Sub BSimpleButtonImportCisAut_Click(sender As Object, e As EventArgs) Handles BSimpleButtonImportCisAut.Click
-            BImportuj(New bButtonImport, ImportVfpFENREVEL.eImportVfpTyp.CisAut, Nothing)
+            BImportuj(New bButtonImport, ImportVfpFENREVEL.eVfpFenrevelImport.CisAuto, Nothing)
         End Sub
 
 
