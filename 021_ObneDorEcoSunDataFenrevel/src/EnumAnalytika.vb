@@ -90,6 +90,18 @@ Public Enum FenrevelAnalytikaPohlad
     KvalitaDat = 62
     DodavateliaDodavky = 63
     DodavateliaKvalita = 64
+    ' Views of another version of the analytics that FormFenrevelAnalytika (002) still names in its chart
+    ' and snapshot branches; no builder of this version computes them and no section offers them.
+    <System.ComponentModel.Browsable(False)> HlavnaKniha = 101
+    <System.ComponentModel.Browsable(False)> HlavnaKnihaSkupiny = 102
+    <System.ComponentModel.Browsable(False)> PredajZaMesiac = 103
+    <System.ComponentModel.Browsable(False)> PredajZaMesiacSkupiny = 104
+    <System.ComponentModel.Browsable(False)> VyvojSkladovejZasoby = 105
+    <System.ComponentModel.Browsable(False)> VyvojSkladovejZasobySkupiny = 106
+    <System.ComponentModel.Browsable(False)> VyvojZasoby = 107
+    <System.ComponentModel.Browsable(False)> VyvojZasobySkupiny = 108
+    <System.ComponentModel.Browsable(False)> ZakaznikloObjem = 109
+    <System.ComponentModel.Browsable(False)> PolozkySkladu = 110
 End Enum
 
 ''' <summary>

@@ -15,4 +15,7 @@ Public Enum FenrevelAnalytikaZdroj
     PrijmyExterne = 9
     VlastnaVyroba = 10
     Peniaze = 11
+    ' A source of another version that FormFenrevelAnalytika (002) still names (its snapshot's time view);
+    ' no loader of this version reads it and no section offers it.
+    <System.ComponentModel.Browsable(False)> MinuleVyrobky = 101
 End Enum

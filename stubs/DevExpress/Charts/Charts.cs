@@ -48,7 +48,7 @@ namespace DevExpress.XtraCharts
         public string VisibleInPanesSerializable { get; set; }
     }
     public partial class AxisX : AxisBase { }
-    public partial class AxisY : AxisBase { }
+    public partial class AxisY : AxisYBase { }
     public abstract partial class Diagram : ChartElement { }
     public partial class XYDiagram : Diagram
     {
@@ -117,11 +117,11 @@ namespace DevExpress.XtraCharts
 
     public interface ISupportTransparency { byte Transparency { get; set; } }
     public abstract partial class SeriesViewBase : ChartElement { }
-    public partial class SideBySideBarSeriesView : SeriesViewBase { }
+    public partial class SideBySideBarSeriesView : XYDiagramSeriesViewBase { }
     public partial class PieSeriesView : SeriesViewBase { }
-    public partial class LineSeriesView : SeriesViewBase { }
-    public partial class PointSeriesView : SeriesViewBase { }
-    public partial class AreaSeriesView : SeriesViewBase, ISupportTransparency { public byte Transparency { get; set; } }
+    public partial class LineSeriesView : XYDiagramSeriesViewBase { }
+    public partial class PointSeriesView : XYDiagramSeriesViewBase { }
+    public partial class AreaSeriesView : XYDiagramSeriesViewBase, ISupportTransparency { public byte Transparency { get; set; } }
     public partial class Area3DSeriesView : SeriesViewBase, ISupportTransparency { public byte Transparency { get; set; } }
     public partial class RadarAreaSeriesView : SeriesViewBase, ISupportTransparency { public byte Transparency { get; set; } }
     public partial class Bar3DSeriesView : SeriesViewBase, ISupportTransparency { public byte Transparency { get; set; } }

@@ -98,77 +98,77 @@ Partial Public Class FormFenrevelAnalytika
                 Text = "Produkty, sezónnosť a ceny"
 
                 PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Produkty, "Produkty – tržby, náklady a marža")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Rast, "Produkty – rast, pokles a zastavenie predaja")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.KalendarneRoky, "Sezónnosť produktov podľa kalendárnych mesiacov")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.SezonneOdchylky, "Sezónne odchýlky cien a priemerných nákladov")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.TrendProduktov, "Produkty – rast, pokles a zastavenie predaja")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Sezonnost, "Sezónnosť produktov podľa kalendárnych mesiacov")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.SezonneSignaly, "Sezónne odchýlky cien a priemerných nákladov")
                 PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.SezonneRebricky, "Sezónne rebríčky – priemer a pokrytie rokov")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.CenyProduktu, "Realizované ceny produktu u partnera v čase")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.MarzaProduktu, "Marža produktu – percento a rozsah")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ZlavyProduktov, "Zľavy podľa produktov")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PohybyProduktu, "Nákup, externé príjmy, výroba a predaj v čase")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ZmenyCennikovychCien, "Zaznamenané zmeny cenníkových cien")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Ceny, "Realizované ceny produktu u partnera v čase")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.RozsahMarze, "Marža produktu – percento a rozsah")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Zlavy, "Zľavy podľa produktov")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.NakupPredajVyvoj, "Nákup, externé príjmy, výroba a predaj v čase")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.HistoriaCien, "Zaznamenané zmeny cenníkových cien")
 
             Case "partneri"
                 Text = "Odberatelia, dodávatelia a peniaze"
 
                 PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Partneri, "Partneri – obrat, marža, doklady a zľavy")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PartneriPeniaze, "Peniaze partnerov – pohľadávky, záväzky a omeškania")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.SplatnostiPohladavokZavazkov, "Splatnosti otvorených dokladov a pásma omeškania")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.SkutocneUhrady, "Skutočné peňažné úhrady v čase")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PeniazePartneri, "Peniaze partnerov – pohľadávky, záväzky a omeškania")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.SplatnostiDoklady, "Splatnosti otvorených dokladov a pásma omeškania")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.UhradyVyvoj, "Skutočné peňažné úhrady v čase")
                 PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PenaznyTok, "Očakávaný peňažný tok na 30 / 60 / 90 dní")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ZavislostPartnerov, "Závislosť od partnerov – podiely a pohľadávky / záväzky")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.OpakovanaZavislost, "TOP 1 / 3 / 5 partnerov v čase")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PoradieDodavatelov, "Evidované alternatívy dodávateľov a jediný zdroj")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.DodavkySklad, "Dodávateľské dodávky – skutočné lehoty, čiastočné príjmy a omeškanie")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.DodavatelskeSpatneDodavky, "Dodávatelia – fyzické vratky a výslovne dodávateľské reklamácie")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.NakupyDodavatelov, "Dodávatelia – nákupy a ziskovosť sortimentu")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.CenyDodavatelov, "Dodávatelia – nákupná, predajná a priemerná nákladová cena")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.InflaciaNakupu, "Zdraženie pravidelných nákupov a dopad na maržu")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PohybyProduktu, "Nákup, externé príjmy, výroba a predaj v čase")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ZmenaObratuPartnerov, "Partneri – zmena obratu a počtu dokladov")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Nakupy, "Partneri – frekvencia a skladba nákupov")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.CenyProduktu, "Ceny u partnera – vývoj a zdraženie")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.KoncentraciaPartnerov, "Závislosť od partnerov – podiely a pohľadávky / záväzky")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.KoncentraciaVyvoj, "TOP 1 / 3 / 5 partnerov v čase")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.AlternativyDodavatelov, "Evidované alternatívy dodávateľov a jediný zdroj")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.DodavateliaDodavky, "Dodávateľské dodávky – skutočné lehoty, čiastočné príjmy a omeškanie")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.DodavateliaKvalita, "Dodávatelia – fyzické vratky a výslovne dodávateľské reklamácie")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.DodavatelskySortiment, "Dodávatelia – nákupy a ziskovosť sortimentu")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.DodavatelskeCeny, "Dodávatelia – nákupná, predajná a priemerná nákladová cena")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ZdrazeniePravidelnychNakupov, "Zdraženie pravidelných nákupov a dopad na maržu")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.NakupPredajVyvoj, "Nákup, externé príjmy, výroba a predaj v čase")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.TrendPartnerov, "Partneri – zmena obratu a počtu dokladov")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.SpravaniePartnerov, "Partneri – frekvencia a skladba nákupov")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Ceny, "Ceny u partnera – vývoj a zdraženie")
                 PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Doklady, "Doklady partnerov")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.VstupnyObrat, "Vývoj obratu partnera v čase")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Vyvoj, "Vývoj obratu partnera v čase")
 
             Case "doklady"
                 Text = "Doklady, objednávky a ponuky"
 
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.VstupnyObrat, "Počet, hodnota a marža dokladov v čase")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.UspesnostPonuk, "Úspešnosť kohort ponúk / objednávok")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ProcesnyReport, "Ponuka → objednávka → dodanie → fakturácia – lehoty a vybavenie")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.DodaneNefakturovane, "Dodané položky bez preukázanej fakturácie")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ObratyObjednavky, "FV / OBJ / CP spolu v čase")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Vyvoj, "Počet, hodnota a marža dokladov v čase")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ObchodnyLievik, "Úspešnosť kohort ponúk / objednávok")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PriebehObchodu, "Ponuka → objednávka → dodanie → fakturácia – lehoty a vybavenie")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.DodaneNevyfakturovane, "Dodané položky bez preukázanej fakturácie")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PorovnanieDokladov, "FV / OBJ / CP spolu v čase")
                 PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Doklady, "Doklady s položkovým detailom")
                 PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.NevybaveneObjednavky, "Nevybavené objednávky a termíny")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.VybaveneObjednavky, "Objednávky – vybavenie k dátumu podľa dodaní a zmien")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Ponuky, "Cenové ponuky a vytvorené objednávky")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ObjednavkyVsFaktury, "Objednávky a nadväzujúce faktúry / dodacie listy")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.VybavenieObjednavokKDatu, "Objednávky – vybavenie k dátumu podľa dodaní a zmien")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.TokPonuky, "Cenové ponuky a vytvorené objednávky")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.TokObjednavky, "Objednávky a nadväzujúce faktúry / dodacie listy")
 
             Case "sklad"
                 Text = "Zásoby a skladové pohyby"
 
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Skladove, "Zásoby k dátumu – predajnosť a pokrytie")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.EfektivitaZasob, "Efektívnosť zásob – priemer, obrátka a zhodnotenie")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.SortimentnaKlasifikacia, "Význam a pravidelnosť sortimentu – ABC / XYZ")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.NepohybliveZasoby, "Dlhodobo nepohyblivé zásoby a viazané peniaze")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ZasobaAZavazky, "Denný priebeh zásoby a termínované záväzky")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.NedostatokZasoby, "Vyčerpanie zásoby a nedostatok počas dodacej lehoty")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.DodavateliaProdukty, "Dodávatelia – termíny a plánované dodacie lehoty")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.NavrhDokupenia, "Návrh dokúpenia – odbyt, zásoba a otvorené objednávky")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Zasoby, "Zásoby k dátumu – predajnosť a pokrytie")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.EfektivnostZasob, "Efektívnosť zásob – priemer, obrátka a zhodnotenie")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.AbcXyz, "Význam a pravidelnosť sortimentu – ABC / XYZ")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.StagnaciaZasob, "Dlhodobo nepohyblivé zásoby a viazané peniaze")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.DennyPlanZasob, "Denný priebeh zásoby a termínované záväzky")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.RizikoZasob, "Vyčerpanie zásoby a nedostatok počas dodacej lehoty")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PlanDodavatelov, "Dodávatelia – termíny a plánované dodacie lehoty")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PlanZasob, "Návrh dokúpenia – odbyt, zásoba a otvorené objednávky")
                 PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Sklady, "Predaj / pohyby podľa skladov")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.VstupnyObrat, "Vývoj hodnoty a množstva pohybov")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PodozrivePohyby, "Neobvyklé položky a pohyby")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Vyvoj, "Vývoj hodnoty a množstva pohybov")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.NeobvyklePohyby, "Neobvyklé položky a pohyby")
                 PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Produkty, "Produkty podľa hodnoty a množstva")
 
             Case "predikcie"
                 Text = "Predikcie a scenáre"
 
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.MesacnyOdhad, "Mesačný odhad hodnoty, marže a počtu dokladov zdroja")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.CoAkGranularne, "Čo ak – individuálne parametre produktov, fixné náklady a dopyt")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.CoAkZakladne, "Čo ak – ceny, množstvo a cieľová marža")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.VstupnyObrat, "Historické dáta pre predikciu")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.MesacnyOdhadPU, "Mesačný odhad PU výnosov, nákladov a výsledku")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Predikcia, "Mesačný odhad hodnoty, marže a počtu dokladov zdroja")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ScenarProdukty, "Čo ak – individuálne parametre produktov, fixné náklady a dopyt")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Scenar, "Čo ak – ceny, množstvo a cieľová marža")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Vyvoj, "Historické dáta pre predikciu")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.UctovnaPredikcia, "Mesačný odhad PU výnosov, nákladov a výsledku")
                 ' The scenario panel is shown only for forecasts. Nothing in this method hides it
                 ' for the other sections.
                 PanelScenar.Visible = True
@@ -176,45 +176,45 @@ Partial Public Class FormFenrevelAnalytika
             Case Else
                 Text = "Tržby a ziskovosť"
 
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.VstupnyObrat, "Tržby, náklady, marža a doklady v čase")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.VysvetleniePredajnychZmien, "Čo vysvetľuje zmenu tržieb – cena, objem, skladba, zľavy a vratky")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.VysvetlenieMarzovychZmien, "Čo vysvetľuje zmenu obchodnej marže – náklad, cena a sortiment")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.RozpocetFirmaKPlan, "Mesačný plán verzus skutočnosť – firma, HS, produkt alebo zákazka")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.RozpocetFenrevelKPlan, "Celkový plán zákaziek a priamo priradené PU")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Vyvoj, "Tržby, náklady, marža a doklady v čase")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PricinyTrzieb, "Čo vysvetľuje zmenu tržieb – cena, objem, skladba, zľavy a vratky")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PricinyMarze, "Čo vysvetľuje zmenu obchodnej marže – náklad, cena a sortiment")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PlanSkutocnost, "Mesačný plán verzus skutočnosť – firma, HS, produkt alebo zákazka")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PlanZakaziek, "Celkový plán zákaziek a priamo priradené PU")
                 PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Strediska, "Ziskovosť podľa hospodárskych stredísk")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.StrediskaVoCase, "Ziskovosť hospodárskych stredísk v čase")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.StrediskaVyvoj, "Ziskovosť hospodárskych stredísk v čase")
                 PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Sklady, "Predaj podľa skladov")
                 PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Doklady, "Tržby a marža jednotlivých dokladov")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ZlavyProduktov, "Zľavy a ich výška podľa produktov")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.SezonneOdchylky, "Sezónne odchýlky cien alebo účtovných nákladov")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PUUcty, "Účtovné výnosy, náklady a výsledok v čase")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PUDruhyVynosovNakladov, "Účtovné výnosy a náklady podľa účtov")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PUStrediska, "Účtovný výsledok podľa stredísk")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.PUStrediskaVoCase, "Účtovný výsledok stredísk v čase")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.FenrevelPuZiskyProduktu, "Orientačný zisk produktov po alokácii rozdielu FENREVEL / PU")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.FenrevelPuZiskyOdberatela, "Orientačný zisk odberateľov po alokácii rozdielu FENREVEL / PU")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.FenrevelPuZiskySortimentuDodavatela, "Orientačný zisk dodávateľského sortimentu po alokácii FENREVEL / PU")
-                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.KontrolaFenrevelPu, "Kontrola základu a rozdielu FENREVEL / PU")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Zlavy, "Zľavy a ich výška podľa produktov")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.SezonneSignaly, "Sezónne odchýlky cien alebo účtovných nákladov")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.UctovnyVyvoj, "Účtovné výnosy, náklady a výsledok v čase")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.UctovneUcty, "Účtovné výnosy a náklady podľa účtov")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.UctovneStrediska, "Účtovný výsledok podľa stredísk")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.UctovneStrediskaVyvoj, "Účtovný výsledok stredísk v čase")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ZiskProdukty, "Orientačný zisk produktov po alokácii rozdielu FENREVEL / PU")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ZiskPartneri, "Orientačný zisk odberateľov po alokácii rozdielu FENREVEL / PU")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ZiskDodavatelia, "Orientačný zisk dodávateľského sortimentu po alokácii FENREVEL / PU")
+                PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.ZosuladeniePU, "Kontrola základu a rozdielu FENREVEL / PU")
         End Select
 
         ' The data quality view is added last in every section, after the section-specific views.
-        PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.Kontinuita, "Rozsah a kvalita dát")
+        PridajPohlad(Data.Fenrevel.FenrevelAnalytikaPohlad.KvalitaDat, "Rozsah a kvalita dát")
 
-        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.Transakcie, "FENREVEL – predaj (FA / DL)")
-        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.Prijem, "FENREVEL – fakturovaný nákup")
-        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.Uctenky, "SHOP – uhradené účtenky")
-        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.ObjednavkaPrijata, "Objednávky prijaté")
-        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.ObjednavkaVystavena, "Objednávky vystavené")
-        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.CenovaPonuka, "Cenové ponuky")
-        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.CenovyDopyt, "Cenové dopyty")
-        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.ExternePrijmy, "FENREVEL – fyzické externé príjmy (PE / DL)")
-        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.Vyroba, "FENREVEL – vlastná výroba (PI / DL)")
-        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.Sklad, "FENREVEL – fyzické skladové pohyby")
-        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.FinancneUhradyFakturacie, "Peniaze – saldo a úhrady vrátane DPH")
+        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.Predaj, "FENREVEL – predaj (FA / DL)")
+        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.Nakup, "FENREVEL – fakturovaný nákup")
+        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.Shop, "SHOP – uhradené účtenky")
+        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.ObjednavkyPrijate, "Objednávky prijaté")
+        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.ObjednavkyVystavene, "Objednávky vystavené")
+        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.CenovePonuky, "Cenové ponuky")
+        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.CenoveDopyty, "Cenové dopyty")
+        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.PrijmyExterne, "FENREVEL – fyzické externé príjmy (PE / DL)")
+        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.VlastnaVyroba, "FENREVEL – vlastná výroba (PI / DL)")
+        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.SkladovePohyby, "FENREVEL – fyzické skladové pohyby")
+        PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.Peniaze, "Peniaze – saldo a úhrady vrátane DPH")
         ' The accounting journal is offered only in the sales and forecast areas. Other sections
         ' get the same list without it.
         If Sekcia = "trzby" OrElse Sekcia = "predikcie" Then
-            PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.UctovnyDennik, "PU – účtovný denník")
+            PridajZdroj(Data.Fenrevel.FenrevelAnalytikaZdroj.Uctovnictvo, "PU – účtovný denník")
         End If
     End Sub
 
@@ -257,7 +257,7 @@ Partial Public Class FormFenrevelAnalytika
             filter.Porovnanie = CType(Math.Max(0, cmbPorovnanie.SelectedIndex), Data.Fenrevel.FenrevelAnalytikaPorovnanie)
             ' PorovnanieOd and PorovnanieDo stay at their defaults unless the custom comparison is
             ' chosen.
-            If filter.Porovnanie = Data.Fenrevel.FenrevelAnalytikaPorovnanie.Vlastne Then
+            If filter.Porovnanie = Data.Fenrevel.FenrevelAnalytikaPorovnanie.VlastneObdobie Then
                 filter.PorovnanieOd = datumPorovnanieOd.DateTime.Date
                 filter.PorovnanieDo = datumPorovnanieDo.DateTime.Date
             End If

@@ -17,7 +17,7 @@ Partial Public Class FormFenrevelAnalytika
 
       Return
 
-    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.PlanyCelkovo AndAlso (Not Me.DataPrehladu.PlanyZakaziekNacitane OrElse Me.DataPrehladu.PlanyZakaziekDatum.Date <> filter.DatumDo.Date) Then
+    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.PlanZakaziek AndAlso (Not Me.DataPrehladu.PlanyZakaziekNacitane OrElse Me.DataPrehladu.PlanyZakaziekDatum.Date <> filter.DatumDo.Date) Then
 
       Me.Filtre_EditValueChanged(Me, EventArgs.Empty)
       lblStav.Text = "Pre celkové plány a súhrny zákaziek stlačte Načítať dáta."
@@ -45,7 +45,7 @@ Partial Public Class FormFenrevelAnalytika
 
       Return
 
-    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.ExpozicieFinancne AndAlso Not Me.DataPrehladu.FinancieNacitane AndAlso FenrevelAnalytikaNacitanie.PovoleneSaldoAgendy(Me.ADE).Count > 0 Then
+    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.KoncentraciaPartnerov AndAlso Not Me.DataPrehladu.FinancieNacitane AndAlso FenrevelAnalytikaNacitanie.PovoleneSaldoAgendy(Me.ADE).Count > 0 Then
 
       Me.Filtre_EditValueChanged(Me, EventArgs.Empty)
       lblStav.Text = "Pre finančnú expozíciu partnerov stlačte Načítať dáta."
@@ -79,7 +79,7 @@ Partial Public Class FormFenrevelAnalytika
     ' Each branch goes through the same handler a filter edit triggers, and the status text is set
     ' after that call, so this message wins over anything the handler writes to lblStav. The first
     ' matching branch wins.
-    If Me.Pohlad = FenrevelAnalytikaPohlad.ZaznamyObchodu AndAlso Not {FenrevelAnalytikaZdroj.Aplikacia, FenrevelAnalytikaZdroj.FakturyPrijate, FenrevelAnalytikaZdroj.PohladavkyPrijate}.All(Function(z) Me.DataPrehladu.NacitaneZdroje.Contains(z)) Then
+    If Me.Pohlad = FenrevelAnalytikaPohlad.PorovnanieDokladov AndAlso Not {FenrevelAnalytikaZdroj.Predaj, FenrevelAnalytikaZdroj.ObjednavkyPrijate, FenrevelAnalytikaZdroj.CenovePonuky}.All(Function(z) Me.DataPrehladu.NacitaneZdroje.Contains(z)) Then
 
       Me.Filtre_EditValueChanged(Me, EventArgs.Empty)
       lblStav.Text = "Pre spoločný prehľad FV / OBJ / CP stlačte Načítať dáta."
@@ -93,21 +93,21 @@ Partial Public Class FormFenrevelAnalytika
 
       Return
 
-    ElseIf (FenrevelAnalytikaDodavatelia.JePohlad(Me.Pohlad) OrElse Me.Pohlad = FenrevelAnalytikaPohlad.VykonnostDodavatelovScenare) AndAlso Not FenrevelAnalytikaDodavatelia.Zdroje.All(Function(z) Me.DataPrehladu.NacitaneZdroje.Contains(z)) Then
+    ElseIf (FenrevelAnalytikaDodavatelia.JePohlad(Me.Pohlad) OrElse Me.Pohlad = FenrevelAnalytikaPohlad.AlternativyDodavatelov) AndAlso Not FenrevelAnalytikaDodavatelia.Zdroje.All(Function(z) Me.DataPrehladu.NacitaneZdroje.Contains(z)) Then
 
       Me.Filtre_EditValueChanged(Me, EventArgs.Empty)
       lblStav.Text = "Pre spoločný dodávateľský prehľad stlačte Načítať dáta."
 
       Return
 
-    ElseIf (Me.Pohlad = FenrevelAnalytikaPohlad.NavrhDokupenia OrElse FenrevelAnalytikaPlanZasobDen.JePohlad(Me.Pohlad)) AndAlso Not Me.DataPrehladu.PlanZasobNacitany Then
+    ElseIf (Me.Pohlad = FenrevelAnalytikaPohlad.PlanZasob OrElse FenrevelAnalytikaPlanZasobDen.JePohlad(Me.Pohlad)) AndAlso Not Me.DataPrehladu.PlanZasobNacitany Then
 
       Me.Filtre_EditValueChanged(Me, EventArgs.Empty)
       lblStav.Text = "Pre návrh dokúpenia stlačte Načítať dáta."
 
       Return
 
-    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.VybaveniePostupne AndAlso Not Me.DataPrehladu.HistorickeObjednavkyNacitane Then
+    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.VybavenieObjednavokKDatu AndAlso Not Me.DataPrehladu.HistorickeObjednavkyNacitane Then
 
       Me.Filtre_EditValueChanged(Me, EventArgs.Empty)
       lblStav.Text = "Pre vybavenie k dátumu stlačte Načítať dáta."
@@ -120,7 +120,7 @@ Partial Public Class FormFenrevelAnalytika
 
     Me.NastavPanelParametrov()
 
-    If Me.Pohlad = FenrevelAnalytikaPohlad.NavrhDokupenia OrElse FenrevelAnalytikaPlanZasobDen.JePohlad(Me.Pohlad) Then
+    If Me.Pohlad = FenrevelAnalytikaPohlad.PlanZasob OrElse FenrevelAnalytikaPlanZasobDen.JePohlad(Me.Pohlad) Then
 
       If FenrevelAnalytikaPlanZasobDen.JePohlad(Me.Pohlad) Then
 
@@ -132,11 +132,11 @@ Partial Public Class FormFenrevelAnalytika
 
       End If
 
-    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.PredpovedTovarovPresneMesiacne OrElse Me.Pohlad = FenrevelAnalytikaPohlad.PredpovedTovarovTaktickeTyzdenne Then
+    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.Predikcia OrElse Me.Pohlad = FenrevelAnalytikaPohlad.UctovnaPredikcia Then
 
       Me.Vysledok = FenrevelAnalytikaPredikcie.Predikcia(Me.DataPrehladu, Me.NacitanyFilter, Convert.ToInt32(Me.spinHorizont.Value))
 
-    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.PlanyScenare Then
+    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.PlanSkutocnost Then
 
       ' Commits the cell being edited. If either step fails, the display stops and the previous
       ' result stays on screen.
@@ -165,7 +165,7 @@ Partial Public Class FormFenrevelAnalytika
 
       Me.Vysledok = FenrevelAnalytikaPlan.Vytvor(Me.DataPrehladu, Me.NacitanyFilter, Me.Pohlad, skupina, Me.Ciele)
 
-    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.PoradiePohybovScenare Then
+    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.PenaznyTok Then
 
       If Not Me.viewParametreScenara.PostEditor OrElse Not Me.viewParametreScenara.UpdateCurrentRow Then Return
 
@@ -186,7 +186,7 @@ Partial Public Class FormFenrevelAnalytika
 
       Me.Vysledok = FenrevelAnalytikaPeniaze.Vytvor(Me.DataPrehladu, Me.NacitanyFilter, Me.Pohlad, FenrevelAnalytikaPeniaze.NacitajParametre(Me.TabulkaPenaznychParametrov))
 
-    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.ScenareProduktov Then
+    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.ScenarProdukty Then
 
       If Not Me.viewParametreScenara.PostEditor OrElse Not Me.viewParametreScenara.UpdateCurrentRow Then Return
 
@@ -207,7 +207,7 @@ Partial Public Class FormFenrevelAnalytika
 
       Me.Vysledok = FenrevelAnalytikaScenare.Vytvor(Me.DataPrehladu, Me.NacitanyFilter, Me.ParametreProduktov)
 
-    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.ScenareHodnoty Then
+    ElseIf Me.Pohlad = FenrevelAnalytikaPohlad.Scenar Then
 
       ' The absolute quantity and the target margin are Nothing when their checkbox is off.
       Dim scenar = New FenrevelAnalytikaScenar With {
@@ -227,7 +227,7 @@ Partial Public Class FormFenrevelAnalytika
     FenrevelAnalytikaPopisy.Oznac(Me.Vysledok, Me.NacitanyFilter)
     Me.Inicializujem = True
     ' The data quality text follows after a blank line, except for SucetZBulharskaSkvaly.
-    Me.txtMetodika.Text = Me.Vysledok.Poznamka & If(Me.Pohlad = FenrevelAnalytikaPohlad.SucetZBulharskaSkvaly, String.Empty, Environment.NewLine & Environment.NewLine & FenrevelAnalytikaKvalitaDat.Popis(Me.DataPrehladu, Me.NacitanyFilter))
+    Me.txtMetodika.Text = Me.Vysledok.Poznamka & If(Me.Pohlad = FenrevelAnalytikaPohlad.KvalitaDat, String.Empty, Environment.NewLine & Environment.NewLine & FenrevelAnalytikaKvalitaDat.Popis(Me.DataPrehladu, Me.NacitanyFilter))
     Me.gridSuhrn.DataSource = Me.Vysledok.Tabulka.DefaultView
     NastavGrid(Me.viewSuhrn, Me.Vysledok.Tabulka)
     ' Any detail shown belonged to the previous result.
@@ -240,7 +240,7 @@ Partial Public Class FormFenrevelAnalytika
     Me.btnDetail.Enabled = True
     Me.btnExport.Enabled = True
     ' The selection chart is not offered for SucetZBulharskaSkvaly or for the money views.
-    Me.btnGrafVyberu.Enabled = Me.Pohlad <> FenrevelAnalytikaPohlad.SucetZBulharskaSkvaly AndAlso Not FenrevelAnalytikaPeniaze.JePohlad(Pohlad)
+    Me.btnGrafVyberu.Enabled = Me.Pohlad <> FenrevelAnalytikaPohlad.KvalitaDat AndAlso Not FenrevelAnalytikaPeniaze.JePohlad(Pohlad)
     Me.btnOtvorDoklad.Enabled = True
 
   End Sub

@@ -68,7 +68,7 @@ Partial Public Class FormFenrevelAnalytika
             cmbPrehlad.SelectedItem = prehlad
             cmbZdroj.SelectedItem = zdroj
             Dim filter = p.Filter.DoFiltra()
-            If p.Predvolba <> FenrevelAnalytikaPredvolbaObdobia.Bez_zmeny Then
+            If p.Predvolba <> FenrevelAnalytikaPredvolbaObdobia.Vlastne Then
                 ' Uses the main year that contains today. If none does, both year bounds are
                 ' passed as Nothing.
                 Dim rok = ADE.ROTDict.HlavneRoky.Values.FirstOrDefault(Function(x) x.RokuZaciatok.Date <= Today AndAlso x.RokuKoniec.Date >= Today)

@@ -57,16 +57,16 @@ Partial Public Class FormFenrevelAnalytika
                         Me.Sekcia = "produkty",
                         Me.Zrusenie.Token,
                         postupHlasenie,
-                        Me.Pohlad = FenrevelAnalytikaPohlad.FakturyTrzbovaStrukturaDetailMix,
-                        Me.Pohlad = FenrevelAnalytikaPohlad.VyrobeneJednotky OrElse FenrevelAnalytikaPlanZasobDen.JePohlad(Me.Pohlad),
-                        Me.Pohlad = FenrevelAnalytikaPohlad.ObjednavkyDetail,
-                        FenrevelAnalytikaDodavatelia.JePohlad(Me.Pohlad) OrElse Me.Pohlad = FenrevelAnalytikaPohlad.DodaneObjednavkyZiskovost,
+                        Me.Pohlad = FenrevelAnalytikaPohlad.PorovnanieDokladov,
+                        Me.Pohlad = FenrevelAnalytikaPohlad.PlanZasob OrElse FenrevelAnalytikaPlanZasobDen.JePohlad(Me.Pohlad),
+                        Me.Pohlad = FenrevelAnalytikaPohlad.VybavenieObjednavokKDatu,
+                        FenrevelAnalytikaDodavatelia.JePohlad(Me.Pohlad) OrElse Me.Pohlad = FenrevelAnalytikaPohlad.AlternativyDodavatelov,
                         FenrevelAnalytikaPorovnania.JePohlad(Me.Pohlad),
                         FenrevelAnalytikaZiskovost.JePohlad(Me.Pohlad),
-                        FenrevelAnalytikaPeniaze.JePohlad(Me.Pohlad) OrElse (Me.Pohlad = FenrevelAnalytikaPohlad.SaldoPrehladVsetkychMD AndAlso FenrevelAnalytikaNacitanie.PovoleneSaldoAgendy(Me.ADE).Count > 0),
+                        FenrevelAnalytikaPeniaze.JePohlad(Me.Pohlad) OrElse (Me.Pohlad = FenrevelAnalytikaPohlad.KoncentraciaPartnerov AndAlso FenrevelAnalytikaNacitanie.PovoleneSaldoAgendy(Me.ADE).Count > 0),
                         FenrevelAnalytikaEfektivnostZasob.JePohlad(Me.Pohlad),
                         FenrevelAnalytikaObchod.JePohlad(Me.Pohlad),
-                        Me.Pohlad = FenrevelAnalytikaPohlad.PlanZasobVykonnostUzlov,
+                        Me.Pohlad = FenrevelAnalytikaPohlad.PlanZakaziek,
                         FenrevelAnalytikaVykonnostDodavatelov.JePohlad(Me.Pohlad)
             )
 

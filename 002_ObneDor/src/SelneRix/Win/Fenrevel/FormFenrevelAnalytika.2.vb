@@ -73,7 +73,7 @@ Partial Public Class FormFenrevelAnalytika
             Dim param As New FormParam(eAplikaciaTyp.FakturaVystavena, "")
             ' A bank source always opens in the "trzby" section. Otherwise the current section is
             ' kept.
-            param.PomParam = If(filterDetailu.Zdroj = FenrevelAnalytikaZdroj.Banka, "trzby", Sekcia)
+            param.PomParam = If(filterDetailu.Zdroj = FenrevelAnalytikaZdroj.Uctovnictvo, "trzby", Sekcia)
             Dim Detail As New FormFenrevelAnalytika(AplikaciaWin, param, DataPrehladu, filterDetailu)
             Dim vybraneKlucePodlaDetailu As New HashSet(Of String)(VybrateKluce())
 
@@ -126,14 +126,14 @@ Partial Public Class FormFenrevelAnalytika
         Try
             Dim rowReklamacie As DataRow = If(karty.SelectedTabPage Is kartaDetail, viewDetail.GetFocusedDataRow(), Nothing)
             ' Columns are tested because the detail table's schema depends on the current view.
-            If Pohlad = FenrevelAnalytikaPohlad.DodavatelskeReklamacie AndAlso
+            If Pohlad = FenrevelAnalytikaPohlad.DodavateliaKvalita AndAlso
                rowReklamacie IsNot Nothing AndAlso
                rowReklamacie.Table.Columns.Contains("_ReklamaciaOid") AndAlso
                Not rowReklamacie.IsNull("_ReklamaciaOid") Then
                 OtvorDodavatelskuReklamaciu(CType(rowReklamacie("_ReklamaciaOid"), Guid), CStr(rowReklamacie("_Rok")))
                 Return
             ElseIf FenrevelAnalytikaPeniaze.JePohlad(Pohlad) OrElse
-                   (Pohlad = FenrevelAnalytikaPohlad.SprievodneDahFV AndAlso
+                   (Pohlad = FenrevelAnalytikaPohlad.KvalitaDat AndAlso
                     rowReklamacie IsNot Nothing AndAlso rowReklamacie.Table.Columns.Contains("_Kluc") AndAlso
                     Not rowReklamacie.IsNull("_Kluc") AndAlso CStr(rowReklamacie("_Kluc")).StartsWith("saldo|")) Then
                 OtvorSaldo()
@@ -240,7 +240,7 @@ Partial Public Class FormFenrevelAnalytika
                 Dim byId As DevExpress.Data.Filtering.CriteriaOperator =
                     GlobalData.GetSecurityCriteria(coll, DevExpress.Data.Filtering.CriteriaOperator.Parse(
                        "Oid = ? And Typ = ? And TypReklamacie = ?",
-                       id, eTypPripadu.Reklamacia, eTypReklamacie.Dodavatelska))
+                       id, eTypPripadu.Reklamácia, eTypReklamacie.Dodávateľská))
                 Dim objekt As XPObjectObneDor = TryCast(uow.FindObject(GetType(tPripad), byId), XPObjectObneDor)
                 If objekt Is Nothing Then
                     Throw New UnauthorizedAccessException("Reklamácia bola odstránená alebo nie je dostupná.")

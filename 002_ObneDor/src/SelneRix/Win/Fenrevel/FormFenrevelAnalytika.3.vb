@@ -37,7 +37,7 @@ Namespace EcoSun.Win.Fenrevel
             ' field also follow the source when it is set during initialization. For the VkBu
             ' source the warehouse filter does not apply, so it is disabled and emptied.
             If sender Is cmbZdroj AndAlso cmbZdroj.SelectedItem IsNot Nothing Then
-                Dim bu As Boolean = CType(cmbZdroj.SelectedItem, Volba(Of FenrevelAnalytikaZdroj)).Hodnota = FenrevelAnalytikaZdroj.VkBu
+                Dim bu As Boolean = CType(cmbZdroj.SelectedItem, Volba(Of FenrevelAnalytikaZdroj)).Hodnota = FenrevelAnalytikaZdroj.Uctovnictvo
                 lblProdukt.Text = If(bu, "Účet / názov", "Produkt / kód")
                 txtSklad.Enabled = Not bu
                 lblSklad.Enabled = Not bu
@@ -116,22 +116,22 @@ Namespace EcoSun.Win.Fenrevel
 #Region "Načítanie dát"
         Private Sub NastavPanelPohladu()
             NastavPanelParametrov()
-            PanelScenar.Visible = Sekcia = "predikcie" AndAlso Pohlad <> FenrevelAnalytikaPohlad.ScenarProduktov
-            PanelPlanZasob.Visible = (Pohlad = FenrevelAnalytikaPohlad.PlanZasobVyrobaLinka OrElse FenrevelAnalytikaPlanZasobDen.JePohlad(Pohlad))
+            PanelScenar.Visible = Sekcia = "predikcie" AndAlso Pohlad <> FenrevelAnalytikaPohlad.ScenarProdukty
+            PanelPlanZasob.Visible = (Pohlad = FenrevelAnalytikaPohlad.PlanZasob OrElse FenrevelAnalytikaPlanZasobDen.JePohlad(Pohlad))
             PanelPorovnanie.Visible = FenrevelAnalytikaPorovnania.JePohlad(Pohlad)
-            lblPartner.Text = If(FenrevelAnalytikaDodavatelia.JePohlad(Pohlad) OrElse Pohlad = FenrevelAnalytikaPohlad.SklPartProdDen, "Dodávateľ", "Partner")
+            lblPartner.Text = If(FenrevelAnalytikaDodavatelia.JePohlad(Pohlad) OrElse Pohlad = FenrevelAnalytikaPohlad.PlanDodavatelov, "Dodávateľ", "Partner")
         End Sub
 
         Private Sub NastavPanelParametrov()
-            Dim ciele_ As Boolean = Pohlad = FenrevelAnalytikaPohlad.PlanCiele
-            kartaParametreScenara.PageVisible = ciele_ OrElse Pohlad = FenrevelAnalytikaPohlad.ScenarProduktov OrElse Pohlad = FenrevelAnalytikaPohlad.PeniazeBudUcty
+            Dim ciele_ As Boolean = Pohlad = FenrevelAnalytikaPohlad.PlanSkutocnost
+            kartaParametreScenara.PageVisible = ciele_ OrElse Pohlad = FenrevelAnalytikaPohlad.ScenarProdukty OrElse Pohlad = FenrevelAnalytikaPohlad.PenaznyTok
             cmbPlanSkupina.Visible = ciele_
             lblPlanSkupina.Visible = ciele_
             kartaParametreScenara.Text = If(ciele_, "Mesačné používateľské ciele",
-                If(Pohlad = FenrevelAnalytikaPohlad.PeniazeBudUcty, "Predpoklady peňažného toku", "Parametre produktov"))
+                If(Pohlad = FenrevelAnalytikaPohlad.PenaznyTok, "Predpoklady peňažného toku", "Parametre produktov"))
             btnProduktyPrepocitaj.Text = "Prepočítať prehľad"
             lblParametreScenara.Text = If(ciele_, "Upravte ciele za celý mesiac; prázdny cieľ je neurčený. PU a obchodná marža sú samostatné základy.",
-                If(Pohlad = FenrevelAnalytikaPohlad.PeniazeBudUcty, "Prázdny počiatočný stav použije dostupné účty; bez predpokladu inkasa zostanú omeškané pohľadávky nezaradené.",
+                If(Pohlad = FenrevelAnalytikaPohlad.PenaznyTok, "Prázdny počiatočný stav použije dostupné účty; bez predpokladu inkasa zostanú omeškané pohľadávky nezaradené.",
                 "Vyplnené MJ nahrádzajú zmenu množstva v percentách; cieľová marža nahrádza percentuálnu zmenu ceny."))
         End Sub
 

@@ -228,8 +228,8 @@ Partial Public Class FormFenrevelAnalytika
         Dim detail As DataTable = If(FenrevelAnalytikaPeniaze.JePohlad(Pohlad), FenrevelAnalytikaPeniaze.Detail(DataPrehladu, Vysledok, kluce), FenrevelAnalytikaVypocty.Detail(PolozkyDetailu))
         ' Assignments later in this sequence win. Client balance switches to the money detail only
         ' if some key has balance details, while partner evaluation always replaces the detail.
-        If Pohlad = FenrevelAnalytikaPohlad.SaldoKlientov AndAlso kluce.Any(Function(k) Vysledok.SaldoDetaily.ContainsKey(k)) Then detail = FenrevelAnalytikaPeniaze.Detail(DataPrehladu, Vysledok, kluce)
-        If Pohlad = FenrevelAnalytikaPohlad.HodnoteniePartnerov Then detail = FenrevelAnalytikaVykonnostDodavatelov.Detail(Vysledok, kluce)
+        If Pohlad = FenrevelAnalytikaPohlad.KvalitaDat AndAlso kluce.Any(Function(k) Vysledok.SaldoDetaily.ContainsKey(k)) Then detail = FenrevelAnalytikaPeniaze.Detail(DataPrehladu, Vysledok, kluce)
+        If Pohlad = FenrevelAnalytikaPohlad.DodavateliaKvalita Then detail = FenrevelAnalytikaVykonnostDodavatelov.Detail(Vysledok, kluce)
         gridDetail.DataSource = detail
         NastavGrid(viewDetail, detail)
         ' A saved layout is applied after NastavGrid, so the default setup does not overwrite it.
@@ -257,7 +257,7 @@ Partial Public Class FormFenrevelAnalytika
         datumPorovnanieOd.DateTime = If(PresnyFilter.PorovnanieOd, If(PresnyFilter.DatumOd.Year > 1, PresnyFilter.DatumOd.AddYears(-1), PresnyFilter.DatumOd))
         datumPorovnanieDo.DateTime = If(PresnyFilter.PorovnanieDo, If(PresnyFilter.DatumDo.Year > 1, PresnyFilter.DatumDo.AddYears(-1), PresnyFilter.DatumDo))
 
-        Dim pohladPodlaZdroja = If(PresnyFilter.Zdroj = FenrevelAnalytikaZdroj.MinuleVyrobky, FenrevelAnalytikaPohlad.PolozkySkladu, FenrevelAnalytikaPohlad.CiseloDokladov)
+        Dim pohladPodlaZdroja = If(PresnyFilter.Zdroj = FenrevelAnalytikaZdroj.MinuleVyrobky, FenrevelAnalytikaPohlad.PolozkySkladu, FenrevelAnalytikaPohlad.Vyvoj)
         ' The time view is added to the list when it is missing, so FindIndex below can always
         ' find it.
         If Not cmbPrehlad.Properties.Items.Cast(Of Volba(Of FenrevelAnalytikaPohlad)).Any(Function(v) v.Hodnota = pohladPodlaZdroja) Then PridajPohlad(pohladPodlaZdroja, "Časový graf výberu")
