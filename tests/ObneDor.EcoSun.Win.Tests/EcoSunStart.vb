@@ -1,8 +1,8 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The program's start as 039 Start.SpustiEcoSun joins it, in a fresh folder: the data bridges (MostikyDataMain), the
-''' window bridges (MostikyWinMain; the module window parts are not loaded by these tests), AplikaciaMainEcoSun,
+''' The program's start as 039 Start.SpustiEcoSun joins it, in a fresh folder: 039's data bridges (MostikyDataMain) and
+''' window bridges (MostikyWinMain: every module's, 002's MostikWinFenrevelDll among them), AplikaciaMainEcoSun,
 ''' SpustacieParametreEcoSun with the default module, the application data and window objects, then
 ''' AplikaciaWin.Start with frmMDIEcoSunMain. The maker's monitor service answers on this machine.
 ''' </summary>
@@ -21,10 +21,10 @@ Public NotInheritable Class EcoSunStart
         Directory.CreateDirectory(Adresar)
         povodnyAdresar = Directory.GetCurrentDirectory()
         Directory.SetCurrentDirectory(Adresar)
-        MostikyDat.Zaregistruj()
+        Global.ObneDor.EcoSun.Exe.MostikyDataMain.InitInstance()
         Dim hlavny As New AplikaciaMainEcoSun()
         Dim spustac As New SpustacieParametreEcoSun(Licencie.DefaultModul, hlavny, Nothing)
-        MostikyOkien.Zaregistruj()
+        Global.ObneDor.EcoSun.Exe.MostikyWinMain.InitInstance()
         AppData = New AplikaciaDataEcosun(Licencie.DefaultModul, New SpolocneAppDataEcoSun())
         AppData.AplikaciaCfg.CestaDatoveProstredia = Adresar
         AppData.AplikaciaCfg.AutoLogin = True
@@ -85,44 +85,6 @@ Public NotInheritable Class EcoSunStart
         If chyba IsNot Nothing Then Throw New Exception("Check on the main window failed", chyba)
         Assert.True(hotovo, "the main window was not shown")
     End Sub
-
-    ''' <summary>039 MostikyDataMain: the data bridges of the modules.</summary>
-    Private NotInheritable Class MostikyDat
-        Inherits MostikyDataEcoSun
-
-        Public Shared Sub Zaregistruj()
-            If MostikyDataEcoSun.Instance IsNot Nothing Then Return
-            Dim m As New MostikyDat()
-            m.Mostiky.Add(eAplikaciaTypEcosun.PamDll, New MostikDataPamDll)
-            m.Mostiky.Add(eAplikaciaTypEcosun.EswDll, New EcoSun.Data.Esw.MostikDataEswDll)
-            m.Mostiky.Add(eAplikaciaTypEcosun.EscDll, New EcoSun.Data.Esc.MostikDataEscDll)
-            m.Mostiky.Add(eAplikaciaTypEcosun.PuDll, New EcoSun.Data.Pu.MostikDataPuDll)
-            m.Mostiky.Add(eAplikaciaTypEcosun.FenrevelDll, New EcoSun.Data.Fenrevel.MostikDataFenrevelDll)
-            m.Mostiky.Add(eAplikaciaTypEcosun.MelvavelDll, New EcoSun.Data.Melvavel.MostikDataMelvavelDll)
-            SetInstance(m)
-        End Sub
-    End Class
-
-    ''' <summary>
-    ''' 039 MostikyWinMain under the same keys: the bridges of the module window parts in the build (003 Pam, 016 Esc, 020 Melvavel, 027 Esw, 035 Vtz);
-    ''' the keys of the modules whose windows are not in the build yet hold 014's base bridge (no windows of its own).
-    ''' </summary>
-    Private NotInheritable Class MostikyOkien
-        Inherits MostikyWinEcosun
-
-        Public Shared Sub Zaregistruj()
-            Dim m As New MostikyOkien()
-            m.Mostiky.Add(eAplikaciaTypEcosun.EswDll, New Global.ObneDor.EcoSun.Win.Esw.MostikWinEswDll)
-            m.Mostiky.Add(eAplikaciaTypEcosun.PamDll, New Global.ObneDor.EcoSun.Win.Pam.MostikWinPamDll)
-            m.Mostiky.Add(eAplikaciaTypEcosun.VtzDll, New Global.ObneDor.EcoSun.Win.Vtz.MostikWinVtzDll)
-            m.Mostiky.Add(eAplikaciaTypEcosun.EscDll, New Global.ObneDor.EcoSun.Win.Esc.MostikWinEscDll)
-            m.Mostiky.Add(eAplikaciaTypEcosun.PuDll, New MostikWinPu)
-            m.Mostiky.Add(eAplikaciaTypEcosun.JuDll, New MostikWinJu)
-            m.Mostiky.Add(eAplikaciaTypEcosun.FenrevelDll, New MostikWinFenrevel)
-            m.Mostiky.Add(eAplikaciaTypEcosun.MelvavelDll, New Global.ObneDor.EcoSun.Win.Melvavel.MostikWinMelvavelDll)
-            SetInstance(m)
-        End Sub
-    End Class
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Directory.SetCurrentDirectory(povodnyAdresar)
