@@ -27,10 +27,8 @@ Public Class FenrevelOknaTesty
                         If Not bMDIMain.Okna.ContainsKey("BarOASISEvidenciaZoznamSkladov") Then
                             MostikyWinEcosun.Instance.MostikFenrevel.InitMdiOkna(s.AppWin)
                         End If
-                        Console.WriteLine("DBG okna: " & bMDIMain.Okna.ContainsKey("BarOASISEvidenciaZoznamSkladov") & " " & bMDIMain.Okna.Count)
                         okno.ClickSpustForm(New DevExpress.XtraBars.ItemClickEventArgs(New DevExpress.XtraBars.BarButtonItem() With {.Name = "BarOASISEvidenciaZoznamSkladov"}, Nothing))
                         Dim grid = CrmOknaTesty.Cakaj(Function() Application.OpenForms.OfType(Of GridSklad)().FirstOrDefault())
-                        Console.WriteLine("DBG forms: " & String.Join(",", Application.OpenForms.OfType(Of Form)().Select(Function(x) x.GetType.Name)))
                         Dim view = DirectCast(grid.Controls.Find("UPanelGridKarta", True).First(), uPanelGrid).GridView
                         For i = 0 To view.RowCount - 1
                             nazvy.Add(DirectCast(view.GetRow(i), tSklad).Nazov)
