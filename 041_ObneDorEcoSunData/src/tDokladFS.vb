@@ -14,7 +14,7 @@ Partial Public MustInherit Class tDokladFS
 
     Private PredkontHelper As HromadnaPredkontaciaOasisHelper
     Private SpotrebnaDanSpolu As Decimal
-    Private KodTypuPredkontacie As String
+    Private KodTypuPredkontacie As String = ""
     ''' <summary>
     ''' Cached templates for the type prefix held in KodTypuPredkontacie.
     ''' </summary>
@@ -42,8 +42,8 @@ Partial Public MustInherit Class tDokladFS
     Public NoveKartaSarzaStav As List(Of tKartaStavSarza)
 
     Private ZamknuteStavKarty As List(Of tKarta)
-    Private ZoznamKatalogOidNaPrepocet As List(Of Guid)
-    Private ZoznamKatalogOidNaPrepocetVyrobneCisla As List(Of Guid)
+    Private ZoznamKatalogOidNaPrepocet As New List(Of Guid)
+    Private ZoznamKatalogOidNaPrepocetVyrobneCisla As New List(Of Guid)
 
 #End Region
 

@@ -81,8 +81,12 @@ Partial Public Class FormVypocetZapozicek
         VynulujZoznam()
     End Sub
 
-    ''' <summary>"Vybrať zapožičané položky": selects the rows of the list with pieces on loan.</summary>
+    ''' <summary>
+    ''' "Vybrať zapožičané položky": builds the list (the designer hides "Vytvoriť podklad", so this visible button is the
+    ''' one that fills it) and selects its rows with pieces on loan.
+    ''' </summary>
     Private Sub BSimpleButton1_Click(sender As Object, e As EventArgs) Handles BSimpleButton1.Click
+        If UzBolLoad Then NaplnZoznam()
         Dim lView = UPanelGridZoznam.GridView
         lView.ClearSelection()
         For i As Integer = 0 To lView.RowCount - 1

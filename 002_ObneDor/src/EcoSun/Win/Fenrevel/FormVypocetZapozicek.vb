@@ -66,7 +66,7 @@ Partial Public Class FormVypocetZapozicek
     ''' <summary>
     ''' A Dictionary holds at most one tPripad per Guid key.
     ''' </summary>
-    Private zoznamZakaziek As Dictionary(Of Guid, tPripad)
+    Private zoznamZakaziek As New Dictionary(Of Guid, tPripad)
     Public EditCollection As XPCollectionSun
     Public EditObject As XPObjectObneDor
     Private CenovaHladina As eCenoveHladiny
