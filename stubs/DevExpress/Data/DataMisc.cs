@@ -27,19 +27,24 @@ namespace System.ComponentModel
                 {
                     if (UseResourceManager && resourceFinder != null && resourceFile != null && resourceName != null)
                     {
-                        var asm = resourceFinder.Assembly;
-                        foreach (var n in asm.GetManifestResourceNames())
-                            if (n.EndsWith("." + resourceFile + ".resources", StringComparison.OrdinalIgnoreCase))
-                            {
-                                var s = new ResourceManager(n.Substring(0, n.Length - ".resources".Length), asm).GetString(resourceName);
-                                if (!string.IsNullOrEmpty(s)) return s;
-                            }
+                        foreach (var rm in Manazery(resourceFinder.Assembly, resourceFile))
+                        {
+                            var s = rm.GetString(resourceName);
+                            if (!string.IsNullOrEmpty(s)) return s;
+                        }
                     }
                 }
                 catch { }
                 return defaultName ?? resourceName;
             }
         }
+        // One resource manager per resource file, as a resource manager is meant to be kept: a new one looks for
+        // satellite assemblies again at each lookup (every logged change of a record asks for its display name).
+        static readonly Collections.Concurrent.ConcurrentDictionary<(Reflection.Assembly, string), ResourceManager[]> manazery =
+            new Collections.Concurrent.ConcurrentDictionary<(Reflection.Assembly, string), ResourceManager[]>();
+        static ResourceManager[] Manazery(Reflection.Assembly asm, string file) => manazery.GetOrAdd((asm, file), k =>
+            Array.ConvertAll(Array.FindAll(asm.GetManifestResourceNames(), n => n.EndsWith("." + file + ".resources", StringComparison.OrdinalIgnoreCase)),
+                n => new ResourceManager(n.Substring(0, n.Length - ".resources".Length), asm)));
     }
 }
 
