@@ -26,6 +26,7 @@ Public Class Opravnenie
         {"SystemSpecialneFunkcie", "Špeciálne funkcie"},
         {"SystemDatabazoveFunkcie", "Databázové funkcie"},
         {"HistoriaZmienZaznamu", "História zmien záznamu"},
+        {"SystemExportImportNastaveni", "Export a import nastavení"},
         {"ZmenaVlastnikaZaznamu", "Zmena vlastníka záznamu"},
         {"PovolitHromadnuZmenu", "Hromadná zmena"},
         {"PovolitOpravuSpolocnychPohladov", "Oprava spoločných pohľadov"},
