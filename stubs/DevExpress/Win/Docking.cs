@@ -62,7 +62,21 @@ namespace DevExpress.XtraBars.Docking
         public ContainerControl Form { get; set; }
         public object MenuManager { get; set; }
         public DockPanelCollection RootPanels { get; } = new DockPanelCollection();
-        public DockPanelCollection Panels => RootPanels;
+        /// <summary>Every panel the manager owns, as the suite lists them: the root and hidden panels, the auto-hidden
+        /// panels in its hide containers and the panels docked on its form, each with the panels it holds.</summary>
+        public DockPanelCollection Panels
+        {
+            get
+            {
+                var all = new DockPanelCollection();
+                void Add(DockPanel p) { if (p == null || all.Contains(p)) return; all.Add(p); foreach (var c in p.Controls.OfType<DockPanel>()) Add(c); }
+                foreach (var p in RootPanels) Add(p);
+                foreach (var p in HiddenPanels) Add(p);
+                foreach (var h in AutoHideContainers) foreach (var p in h.Controls.OfType<DockPanel>()) Add(p);
+                if (Form != null) foreach (var p in Form.Controls.OfType<DockPanel>()) Add(p);
+                return all;
+            }
+        }
         public DockPanelCollection HiddenPanels { get; } = new DockPanelCollection();
         public List<AutoHideContainer> AutoHideContainers { get; } = new List<AutoHideContainer>();
         public string[] TopZIndexControls2 { get; set; }
