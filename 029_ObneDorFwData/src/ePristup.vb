@@ -86,16 +86,18 @@ Public Enum ePristup
     Neviditelny = Zakázané
     Zobraz = Povolené
     Ziadne = Zakázané
-    Read = Povolené
-    R = Povolené
+    ' Read-only access (Read, R, Nahlad, PRZp, Citanie, luba): its callers lock the fields or refuse the entry with it,
+    ' which the three values give for a refused right.
+    Read = Zakázané
+    R = Zakázané
     Nepovoleny_00 = Zakázané
-    Nahlad = Povolené
+    Nahlad = Zakázané
     Pokracuj = Povolené
     UplnyPristup = Povolené
-    luba = Povolené
+    luba = Zakázané
     Cistat = Povolené
-    PRZp = Povolené
-    Citanie = Povolené
+    PRZp = Zakázané
+    Citanie = Zakázané
     Tvorba = Povolené
     Vyhradeny = Povolené
     Total = Povolené

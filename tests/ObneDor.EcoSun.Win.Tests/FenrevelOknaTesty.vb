@@ -6,8 +6,9 @@ Imports ObneDor.EcoSun.Win.Fenrevel
 Public Class FenrevelOknaTesty
 
     ''' <summary>
-    ''' The bridge registers the trade module's windows (InitMdiOkna, as the main window does for the module) and "Sklady"
-    ''' opens as its menu item does (ClickSpustForm): 002's GridSklad lists the warehouses of the database.
+    ''' The bridge registers the trade module's windows (InitMdiOkna, as the main window does for the module), the issued
+    ''' invoices among them once the module's rights are given, and "Sklady" opens as its menu item does (ClickSpustForm):
+    ''' 002's GridSklad lists the warehouses of the database.
     ''' </summary>
     <Fact>
     Public Sub OknoSklady_CezMostikFenrevel_ZobraziSkladyZDatabazy()
@@ -24,9 +25,22 @@ Public Class FenrevelOknaTesty
                         ' The trade module with its stock agenda is on.
                         s.AppData.SpolocneAppData.Moduly.Fenrevel = True
                         s.AppData.Nastavenia.Global.FenrevelModulySklad = True
+                        s.AppData.Nastavenia.Global.FenrevelModulyFaktury = True
+                        ' The module's rights catalogue (run by its data set-up, InicializaciaOasis), given to the users
+                        ' and groups as the conversions give new rights (Konverzie.NaplnOpravneniaUzivatelov).
+                        OasisOpravnenia.VytvorCiselnikOpravneni(s.AppData)
+                        Using uow As New UnitOfWorkSun(s.AppData)
+                            For Each u As tUzivatelBase In New XPCollection(Of tUzivatelBase)(uow).ToList()
+                                Opravnenie.InicializujOpravneniaSolo(u, uow)
+                            Next
+                            uow.CommitChanges()
+                        End Using
+                        s.AppData.AktualnyUzivatel.NacitajAktualneOpravnenia()
                         If Not bMDIMain.Okna.ContainsKey("BarOASISEvidenciaZoznamSkladov") Then
                             MostikyWinEcosun.Instance.MostikFenrevel.InitMdiOkna(s.AppWin)
                         End If
+                        ' The administrator has the issued invoices (their right PristupFV) in the module's menu.
+                        Assert.True(bMDIMain.Okna.ContainsKey("BarOASISVstupyDokladyVydajOdbytFaktury"), "FA vystavené is not in the menu")
                         okno.ClickSpustForm(New DevExpress.XtraBars.ItemClickEventArgs(New DevExpress.XtraBars.BarButtonItem() With {.Name = "BarOASISEvidenciaZoznamSkladov"}, Nothing))
                         Dim grid = CrmOknaTesty.Cakaj(Function() Application.OpenForms.OfType(Of GridSklad)().FirstOrDefault())
                         Dim view = DirectCast(grid.Controls.Find("UPanelGridKarta", True).First(), uPanelGrid).GridView

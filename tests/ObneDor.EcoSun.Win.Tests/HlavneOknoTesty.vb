@@ -4,6 +4,7 @@ Public Class HlavneOknoTesty
     ''' <summary>
     ''' A fresh folder: the start makes the data environment and its EcoSun database, logs in, shows the main window;
     ''' with no own organisation yet it offers the first set-up (ZaciatokEcoSun), which the user closes for later.
+    ''' The start warns neither of a missing right nor of an incorrect left menu layout.
     ''' </summary>
     <Fact>
     Public Sub StartNaCistomAdresari_UkazeHlavneOknoSUvodnymNastavenim()
@@ -18,6 +19,10 @@ Public Class HlavneOknoTesty
             End Using
             Assert.True(uvod, "the first set-up was not offered")
             Assert.Contains(s.Hlasky, Function(h) h.Contains("úvodnú inicializáciu"))
+            ' Neither the warning of a right missing from the catalogues (the resource MdiNespravneOpravnenia, its name as
+            ' its text here) nor the one of a left menu layout with no dock panel.
+            Assert.DoesNotContain("MdiNespravneOpravnenia", s.Hlasky)
+            Assert.DoesNotContain(s.Hlasky, Function(h) h.StartsWith("Načítané rozloženie ľavého menu je nekorektné"))
             Assert.NotNull(s.AppData.AktualnyUzivatel)
             Assert.Contains("BarSYSTEMSystemKoniec", menu)
         End Using
