@@ -168,6 +168,7 @@ Public Class SpustacieParametreEcoSun
                     Vysledok = SpustParam_runBasic(spustanciParam, True)
                 Case Else
                     LogPrikazovehoRiadka.Chyba("Pre rozpoznaný prepínač sa nenašla obsluha v aplikácii.")
+                    Systemove.IsBackgroundProcess = False
                     Vysledok = False
             End Select
         Else

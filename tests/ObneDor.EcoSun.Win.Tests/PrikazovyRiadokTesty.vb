@@ -1,0 +1,186 @@
+Imports System.Diagnostics
+
+''' <summary>
+''' The program's command line (039 Start.Main; 036 SpustacieParametreFw.PreverArgumenty; 014
+''' SpustacieParametreEcoSun.SpustParametre and RunService): each job runs the built program (039's bin folder) as its own
+''' process in one fresh copy of that folder, with the test's display, in Slovak culture as where the program is used. The
+''' first run, a batch job, creates the data environment "ObneDor" (the shared fixture); the jobs read what the program
+''' leaves: its exit code, its command-line log (LogFiles/CommandLine), the function logs and the files it writes.
+''' </summary>
+Public Class PrikazovyRiadokTesty
+    Implements IClassFixture(Of PrikazovyRiadokTesty.Program)
+
+    Private ReadOnly p As Program
+
+    Public Sub New(program As Program)
+        p = program
+    End Sub
+
+    ''' <summary>A fresh copy of the program's folder; its first run is the bank statement job of an unknown bank.</summary>
+    Public NotInheritable Class Program
+        Implements IDisposable
+
+        Public ReadOnly Adresar As String = Path.Combine(Path.GetTempPath(), "ecosuncmd-" & Guid.NewGuid().ToString("N"))
+        ''' <summary>The exit code of the first run: -APITBvypis:ObneDor 99 true false (no bank 99 in the new environment).</summary>
+        Public ReadOnly VypisKod As Integer
+
+        Public Sub New()
+            Dim bin As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "039_ObneDorEcoSunExe", "src", "bin", "Release"))
+            Directory.CreateDirectory(Adresar)
+            For Each subor In Directory.GetFiles(bin).Where(Function(s) Not s.Contains(".db"))
+                File.Copy(subor, Path.Combine(Adresar, Path.GetFileName(subor)))
+            Next
+            For Each subor In Directory.GetFiles(Path.Combine(bin, "Default"), "*", SearchOption.AllDirectories)
+                Dim ciel = Path.Combine(Adresar, subor.Substring(bin.Length + 1))
+                Directory.CreateDirectory(Path.GetDirectoryName(ciel))
+                File.Copy(subor, ciel)
+            Next
+            Using proces = Spusti("-APITBvypis:ObneDor 99 true false")
+                Assert.True(proces.WaitForExit(420000), "the first batch run did not end")
+                VypisKod = proces.ExitCode
+            End Using
+        End Sub
+
+        ''' <summary>Starts the program in its folder with the arguments (mono from PATH).</summary>
+        Public Function Spusti(argumenty As String) As Process
+            Dim info As New ProcessStartInfo("mono", """" & Path.Combine(Adresar, "ObneDor.EcoSun.exe") & """ " & argumenty) With {
+                .WorkingDirectory = Adresar, .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+            info.EnvironmentVariables("MONO_IOMAP") = "all"
+            info.EnvironmentVariables("LANG") = "sk_SK.UTF-8"
+            Dim proces = Process.Start(info)
+            AddHandler proces.OutputDataReceived, Sub(s, e) If e.Data IsNot Nothing Then Console.WriteLine("  | " & e.Data)
+            AddHandler proces.ErrorDataReceived, Sub(s, e) If e.Data IsNot Nothing Then Console.WriteLine("  | " & e.Data)
+            proces.BeginOutputReadLine()
+            proces.BeginErrorReadLine()
+            Return proces
+        End Function
+
+        ''' <summary>The newest command-line log of the switch (EcoSun-CMD_&lt;switch&gt;_*.log), empty before one is written.</summary>
+        Public Function Log(prepinac As String) As String
+            Dim adr = Path.Combine(Adresar, "LogFiles", "CommandLine")
+            If Not Directory.Exists(adr) Then Return String.Empty
+            Dim subor = Directory.GetFiles(adr, "EcoSun-CMD_" & prepinac & "_*.log").OrderBy(Function(s) File.GetLastWriteTimeUtc(s)).LastOrDefault()
+            If subor Is Nothing Then Return String.Empty
+            Using r As New StreamReader(New FileStream(subor, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
+                Return r.ReadToEnd()
+            End Using
+        End Function
+
+        ''' <summary>Waits (at most sekund) until the switch's log holds the text.</summary>
+        Public Function CakajNaLog(prepinac As String, text As String, sekund As Integer) As String
+            Dim koniec = DateTime.Now.AddSeconds(sekund)
+            Do
+                Dim obsah = Log(prepinac)
+                If obsah.Contains(text) OrElse DateTime.Now > koniec Then Return obsah
+                Threading.Thread.Sleep(500)
+            Loop
+        End Function
+
+        Public Shared Sub Ukonci(proces As Process)
+            If Not proces.HasExited Then
+                proces.Kill()
+                proces.WaitForExit(10000)
+            End If
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Try
+                Directory.Delete(Adresar, True)
+            Catch
+            End Try
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' The bank statement job (-APITBvypis with the environment after its colon, the bank's number and the two pairing
+    ''' flags) logs in as the system user without a window and answers by its exit codes: 4 and a line in its function log
+    ''' for a bank the environment does not have; 2 for missing arguments, before any log-in.
+    ''' </summary>
+    <Fact>
+    Public Sub VypisBanky_NeznamaBankaKod4_ChybajuceArgumentyKod2()
+        Assert.Equal(4, p.VypisKod)
+        Assert.Contains("Prihlásené dátové prostredie: ObneDor. Prihlásený používateľ: Systém.", p.Log("-APITBvypis"))
+        Dim funkcnyLog = File.ReadAllText(Path.Combine(p.Adresar, "Log", "ApiTatrabanky_BV_CommandLine.log"))
+        Assert.Contains(" 99 ", funkcnyLog)
+        Using proces = p.Spusti("-APITBvypis:ObneDor 99 true")
+            Assert.True(proces.WaitForExit(60000))
+            Assert.Equal(2, proces.ExitCode)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' -ZAL: backs the named environment up as the system user and ends: the backup window counts down and backs up into
+    ''' the backup folder set for the environment (tZalohovanie.DirZalohy, as the user sets it in the backup window), then
+    ''' closes; the database's zip lies in &lt;folder&gt;\ObneDor\&lt;date&gt;\000.
+    ''' </summary>
+    <Fact>
+    Public Sub Zaloha_ZapiseZipDatabazyASkonci()
+        Dim ciel = Path.Combine(p.Adresar, "zalohy")
+        Directory.CreateDirectory(ciel)
+        Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(p.Adresar, "EcosunDB.db"))
+            c.Open()
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = "INSERT INTO tZalohovanie (Oid, DirZalohy, OptimisticLockField) VALUES (@oid, @dir, 0)"
+                cmd.Parameters.AddWithValue("@oid", Guid.NewGuid().ToString())
+                cmd.Parameters.AddWithValue("@dir", ciel)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Using proces = p.Spusti("-ZAL:ObneDor")
+            Dim skoncil = proces.WaitForExit(180000)
+            If Not skoncil Then Program.Ukonci(proces)
+            Assert.True(skoncil, "the backup run did not end")
+            Assert.Equal(0, proces.ExitCode)
+        End Using
+        Dim zip = Path.Combine(ciel, "ObneDor", DateTime.Now.ToString("yyyyMMdd"), "000", "EcoSun_zaloha_databaza.zip")
+        Assert.True(File.Exists(zip), zip)
+        Assert.True(New FileInfo(zip).Length > 0)
+    End Sub
+
+    ''' <summary>-D: logs into the named data environment (as the system user) and goes on to the program's start.</summary>
+    <Fact>
+    Public Sub DatoveProstredie_PrihlasiDoMenovanehoProstredia()
+        Using proces = p.Spusti("-D:ObneDor")
+            Try
+                Dim log = p.CakajNaLog("-D", "Prihlásené dátové prostredie:", 120)
+                Assert.Contains("Prihlásené dátové prostredie: ObneDor. Prihlásený používateľ: Systém.", log)
+                Assert.False(proces.HasExited)
+            Finally
+                Program.Ukonci(proces)
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>A switch the program does not know is written to its log as unhandled and the plain start goes on.</summary>
+    <Fact>
+    Public Sub NeznamyPrepinac_ZapiseSaAStartPokracuje()
+        Using proces = p.Spusti("-NEZNAMY")
+            Try
+                Dim log = p.CakajNaLog("-NEZNAMY", "Pokračuje sa štartom používateľského rozhrania.", 60)
+                Assert.Contains("Pre rozpoznaný prepínač sa nenašla obsluha v aplikácii.", log)
+                Assert.Contains("Pokračuje sa štartom používateľského rozhrania.", log)
+                Assert.False(proces.HasExited)
+            Finally
+                Program.Ukonci(proces)
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>A file EcoSun.kill created beside the running program ends it (039's watcher).</summary>
+    <Fact>
+    Public Sub EcoSunKill_UkonciBeziaciProgram()
+        Dim kill = Path.Combine(p.Adresar, "EcoSun.kill")
+        Using proces = p.Spusti(String.Empty)
+            Try
+                Threading.Thread.Sleep(8000)
+                Assert.False(proces.HasExited, "the program ended by itself")
+                File.WriteAllText(kill, String.Empty)
+                Assert.True(proces.WaitForExit(20000), "EcoSun.kill did not end the program")
+            Finally
+                Program.Ukonci(proces)
+                File.Delete(kill)
+            End Try
+        End Using
+    End Sub
+
+End Class
