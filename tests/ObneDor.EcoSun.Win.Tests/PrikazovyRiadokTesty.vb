@@ -66,6 +66,16 @@ Public Class PrikazovyRiadokTesty
             End Using
         End Function
 
+        ''' <summary>Deletes the switch's earlier command-line logs (before a new run of it is watched).</summary>
+        Public Sub VymazLogy(prepinac As String)
+            Dim adr = Path.Combine(Adresar, "LogFiles", "CommandLine")
+            If Directory.Exists(adr) Then
+                For Each subor In Directory.GetFiles(adr, "EcoSun-CMD_" & prepinac & "_*.log")
+                    File.Delete(subor)
+                Next
+            End If
+        End Sub
+
         ''' <summary>Waits (at most sekund) until the switch's log holds the text.</summary>
         Public Function CakajNaLog(prepinac As String, text As String, sekund As Integer) As String
             Dim koniec = DateTime.Now.AddSeconds(sekund)
@@ -140,6 +150,7 @@ Public Class PrikazovyRiadokTesty
     ''' <summary>-D: logs into the named data environment (as the system user) and goes on to the program's start.</summary>
     <Fact>
     Public Sub DatoveProstredie_PrihlasiDoMenovanehoProstredia()
+        p.VymazLogy("-D")
         Using proces = p.Spusti("-D:ObneDor")
             Try
                 Dim log = p.CakajNaLog("-D", "Prihlásené dátové prostredie:", 120)
@@ -166,13 +177,15 @@ Public Class PrikazovyRiadokTesty
         End Using
     End Sub
 
-    ''' <summary>A file EcoSun.kill created beside the running program ends it (039's watcher).</summary>
+    ''' <summary>A file EcoSun.kill created beside the running program (here started with -D:) ends it (039's watcher).</summary>
     <Fact>
     Public Sub EcoSunKill_UkonciBeziaciProgram()
         Dim kill = Path.Combine(p.Adresar, "EcoSun.kill")
-        Using proces = p.Spusti(String.Empty)
+        p.VymazLogy("-D")
+        Using proces = p.Spusti("-D:ObneDor")
             Try
-                Threading.Thread.Sleep(8000)
+                ' The watcher is set before the arguments are read.
+                Assert.Contains("Spracovanie argumentov.", p.CakajNaLog("-D", "Spracovanie argumentov.", 60))
                 Assert.False(proces.HasExited, "the program ended by itself")
                 File.WriteAllText(kill, String.Empty)
                 Assert.True(proces.WaitForExit(20000), "EcoSun.kill did not end the program")
