@@ -1166,7 +1166,7 @@ Partial Public Class DatoveFunkciePAM
 		End If
 
 		' zmazanie duplicirovaneho zaznamu na 2022 upraveny na rok 2023
-		Dim vUpraveneSocPoisOdvody As New XPCollectionSun(Of tSocPoistovnaOdvody)(CriteriaOperator.Parse(String.Format("GetDate({0})=? And {1}=?", "PlatnostOd", "NpMaximalnyVZ"), New Date(2022, 1, 1, 0, 0, 0), 8477D))
+		Dim vUpraveneSocPoisOdvody As New XPCollectionSun(Of tSocPoistovnaOdvody)(Me.uow, CriteriaOperator.Parse(String.Format("GetDate({0})=? And {1}=?", "PlatnostOd", "NpMaximalnyVZ"), New Date(2022, 1, 1, 0, 0, 0), 8477D))
 		' Removes rows dated 1 January 2022 that carry the 2023 cap 8477 in NpMaximalnyVZ. The
 		' filter needs both the date and that exact cap, so a 2022 row with the 2022 cap 7931
 		' is left alone. It runs after the 2023 row has been ensured, and the deletion and the

@@ -43,9 +43,9 @@ Public Class tNastaveniaPamGlobal
     ''' selects the branch built on MinimalnaMzda and the Rezim hours. The alias strings are plain
     ''' text, so renaming a field breaks them only when they are evaluated, not at compile time.
     ''' </summary>
-    Dim PocitanieOdRoku As Integer = 0
-    Dim Koeficient As Decimal = 0
-    Dim Koef1_174 As Double
+    <NonPersistent> Public PocitanieOdRoku As Integer = 0
+    <NonPersistent> Public Koeficient As Decimal = 0
+    <NonPersistent> Public Koef1_174 As Double
     ''' <summary>
     ''' Sets the alias mode from the application's open period, ROT.ObdobieRokMesiac, not from this
     ''' record's Mesiac and Rok. The same record can therefore show different calculated values
