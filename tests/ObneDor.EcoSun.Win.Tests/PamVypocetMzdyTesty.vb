@@ -7,12 +7,14 @@ Imports ObneDor.EcoSun.Win.Tests.PamZamestnanecTesty
 Public Class PamVypocetMzdyTesty
 
     ''' <summary>
-    ''' The payroll module is on and its data set up as the conversions set it up for an on module (insurers with the
-    ''' year's rates, wage item definitions, tax rates). Ján Novák, in good health, insured with the social insurer and
-    ''' VšZP, has a monthly paid employment from the first day of the year with the monthly wage M002 of 1,500.00. The
-    ''' user clicks Spracovanie > Výpočet miezd in the PAM menu: the month's payslip is in the database with the gross
-    ''' wage of 1,500.00, the employee's health contribution at the year's rate, the social contributions, the tax
-    ''' advance and the net wage = gross - contributions - tax.
+    ''' The insurers with the year's rates and the tax bands are filled as the payroll set-up fills them in code; the test
+    ''' enters the few code-list rows the set-up reads from its data files (not here): the monthly wage item M002, the
+    ''' month's payroll settings (the year's minimum wage), the garnishment constants (which hold the payroll lock). Ján
+    ''' Novák, in good health, insured with the social insurer and VšZP, has a monthly paid full-time employment from the
+    ''' first day of the year with the monthly wage M002 of 1,500.00 and no tax allowance claimed. The user clicks
+    ''' Výpočet miezd in the PAM menu: the month's payslip is in the database with the gross wage of 1,500.00, the
+    ''' employee's contributions at the year's rates (216.00), the tax advance of 19 % of 1,284.00 and the net wage =
+    ''' gross - contributions - tax.
     ''' </summary>
     <Fact>
     Public Sub MenuPam_VypocetMiezd_VypocitaVyplatnuPasku()
@@ -63,6 +65,8 @@ Public Class PamVypocetMzdyTesty
                             pomer.Parametre.DruhPracovnehoPomeru = enumDruhPracovnehoPomeru.Mesačne_odmeňovaný
                             pomer.Parametre.UvazokHodin = 40D
                             pomer.Parametre.DruhRLFO = New XPCollection(Of tcisDruhRLFO)(uow).FirstOrDefault()
+                            ' The wage's validity ends with the year: an open end (an empty date) is stored as a date, not as
+                            ' NULL, by the data layer stand-in, and the computation reads open items by IsNull(PlatnostDo).
                             Dim mzda As New tPamMzdove(uow) With {.PamPracovnyPomer = pomer, .Ciastka = 1500D, .PlatnostOd = New Date(rok, 1, 1), .PlatnostDo = New Date(rok, 12, 31),
                                 .MzdovaPolozka = uow.FindObject(Of tDefiniciaMzdovaPolozka)(CriteriaOperator.Parse("Kod=? And Not IsNull(RodicMzdovejPolozky)", "M002"))}
                             uow.CommitChanges()
