@@ -111,6 +111,19 @@ Public Module SpolFun
                                         Optional ByVal lVyska As Integer = -1, Optional ByVal lVlastnostEditora As String = "EditValue")
         NastavLookUp(lLookUpEdit, lDisplayMember, lView, lDataMember, lStlpce, lSirkaPopup)
         Naviaz(lLookUpEdit, If(String.IsNullOrEmpty(lVlastnostEditora), "EditValue", lVlastnostEditora), lEditCollection, lDataMember)
+        ' s19f: a member ending in "!" holds the object the view's row stands for (as _frmEditDetail's NaviazViewNaObjekt
+        ' does for the edited object): the lookup's value is the row's key, the member the object of the view's session.
+        Dim view = TryCast(lView, XPView), edit = TryCast(lLookUpEdit, LookUpEditBase)
+        If Not If(lDataMember, "").EndsWith("!") OrElse view?.ObjectClassInfo?.KeyProperty Is Nothing OrElse edit Is Nothing OrElse edit.DataBindings.Count = 0 Then Return
+        Dim kluc = view.ObjectClassInfo.KeyProperty.Name
+        If view.Properties.Count = 0 Then
+            For Each clen In New String() {kluc, lDisplayMember}.Concat(If(lStlpce, New String() {})).Select(Function(x) x.TrimStart("$"c)).Distinct()
+                view.AddProperty(clen, clen)
+            Next
+        End If
+        edit.Properties.ValueMember = kluc
+        AddHandler edit.DataBindings(0).Format, Sub(s, e) If TypeOf e.Value Is PersistentBase Then e.Value = view.Session.GetKeyValue(e.Value)
+        AddHandler edit.DataBindings(0).Parse, Sub(s, e) e.Value = If(ObneDor.Fw.Data.DataSpolFun.MaHodnotu(e.Value), view.Session.GetObjectByKey(view.ObjectClassInfo, e.Value), Nothing)
     End Sub
 
     ''' <summary>As BindXpoLookupView, the value being the row's Oid.</summary>

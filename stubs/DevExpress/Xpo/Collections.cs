@@ -398,9 +398,9 @@ namespace DevExpress.Xpo
             var objs = inTransaction ? session.GetObjectsInTransaction(ci, null, false) : session.GetObjects(ci, null, null, 0, false, false);
             return objs.Cast<object>().Where(o => !(o is PersistentBase pb && pb.IsDeleted)).Cast<T>();
         }
-        public IEnumerator<T> GetEnumerator() => Load().ToList().GetEnumerator();
+        public virtual IEnumerator<T> GetEnumerator() => Load().ToList().GetEnumerator();
         IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
-        public IQueryable<T> AsQueryable() => Load().ToList().AsQueryable();
+        public virtual IQueryable<T> AsQueryable() => Load().ToList().AsQueryable();
         public static XPQuery<T> TransformExpression(Session session, CriteriaOperator criteria) => new XPQuery<T>(session);
     }
 

@@ -658,8 +658,11 @@ namespace DevExpress.Xpo
                 var lockUpdates = new List<Tuple<object, int>>();
                 foreach (var o in ordered)
                 {
-                    var ci = GetClassInfo(o); EnsureSchema(ci);
+                    var ci = GetClassInfo(o);
                     var pb = o as PersistentBase;
+                    // An object of a non-persistent class (a helper row made in the session) has no table: XPO stores nothing for it.
+                    if (!ci.IsPersistent) { if (pb != null) pb.isSaving = false; continue; }
+                    EnsureSchema(ci);
                     bool isNew = IsNewObject(o);
                     if (isNew && pb != null && pb.IsDeleted) continue;
                     var key = ci.KeyProperty;

@@ -18,14 +18,15 @@ namespace DevExpress.Xpo
         IQueryable<T> Nacitane => nacitane ?? (nacitane = AsQueryable());
         Type IQueryable.ElementType => typeof(T);
         Expression IQueryable.Expression => Nacitane.Expression;
-        IQueryProvider IQueryable.Provider => new XPQueryProvider(Nacitane.Provider);
+        IQueryProvider IQueryable.Provider => new XPQueryProvider(Nacitane.Provider, session);
     }
 
     /// <summary>Runs the query's expression over the loaded objects, with member paths made safe for empty references.</summary>
     sealed class XPQueryProvider : IQueryProvider
     {
         readonly IQueryProvider vnutorny;
-        public XPQueryProvider(IQueryProvider vnutorny) { this.vnutorny = vnutorny; }
+        internal readonly Session Session;
+        public XPQueryProvider(IQueryProvider vnutorny, Session session) { this.vnutorny = vnutorny; Session = session; }
         public IQueryable CreateQuery(Expression expression)
         {
             var typ = expression.Type.GetInterfaces().Concat(new[] { expression.Type })
@@ -56,14 +57,16 @@ namespace DevExpress.Xpo
         }
     }
 
-    sealed class XPQueryVysledok<TElement> : IOrderedQueryable<TElement>
+    // As in XPO, an operator on a query gives a query again (the program keeps qZakazky.Where(...) as an XPQuery(Of T)).
+    sealed class XPQueryVysledok<TElement> : XPQuery<TElement>, IOrderedQueryable<TElement>
     {
         readonly XPQueryProvider provider;
-        public XPQueryVysledok(XPQueryProvider provider, Expression expression) { this.provider = provider; Expression = expression; }
+        public XPQueryVysledok(XPQueryProvider provider, Expression expression) : base(provider.Session) { this.provider = provider; Expression = expression; }
         public Type ElementType => typeof(TElement);
         public Expression Expression { get; }
         public IQueryProvider Provider => provider;
-        public IEnumerator<TElement> GetEnumerator() => provider.Vyhodnot<TElement>(Expression).GetEnumerator();
+        public override IEnumerator<TElement> GetEnumerator() => provider.Vyhodnot<TElement>(Expression).GetEnumerator();
+        public override IQueryable<TElement> AsQueryable() => provider.Vyhodnot<TElement>(Expression).ToList().AsQueryable();
         IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }
 }
