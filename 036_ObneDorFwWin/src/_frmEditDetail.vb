@@ -369,7 +369,7 @@ Public Class _frmEditDetail
     End Function
 
     Private Sub Naviaz(ctrl As Control, vlastnostCtrl As String, vlastnost As String)
-        If ctrl Is Nothing OrElse _objekt Is Nothing Then Return
+        If ctrl Is Nothing OrElse _objekt Is Nothing OrElse String.IsNullOrEmpty(vlastnost) Then Return
         Dim clen As String = vlastnost.TrimEnd("!"c)
         Dim obj = Zdroj(clen)
         If obj Is Nothing Then Return

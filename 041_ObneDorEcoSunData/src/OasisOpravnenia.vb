@@ -1,3 +1,4 @@
+Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 
 Public Class InicializaciaOasis
@@ -18,6 +19,11 @@ End Class
 Public Class OasisOpravnenia
 
 	Public Shared Sub VytvorCiselnikOpravneni(lAplikaciaData As AplikaciaData)
-
+		' The trade module's access rights its menu asks for (issued and received invoices, receivables, payables).
+		Dim lUow As New UnitOfWorkEcoSun(lAplikaciaData)
+		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Fenrevel, "PristupFV", "Prístup k vystaveným faktúram", "FENREVEL", ePristup.Povolené)
+		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Fenrevel, "PristupPohladavky", "Prístup k pohľadávkam", "FENREVEL", ePristup.Povolené)
+		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Fenrevel, "PristupZavazky", "Prístup k záväzkom", "FENREVEL", ePristup.Povolené)
+		lUow.CommitChanges()
 	End Sub
 End Class
