@@ -66,7 +66,8 @@ Public Class bSearchLookUpEditLinq
 #Region "Public Methods"
     Public Sub SetDataSource(lQueryHelper As QueryHelper)
         View = Properties.View
-        ' LinqIFSource must be assigned before this call; it is bound as it is.
+        ' The lookup's source runs the query given (as uPanelGrid makes its own); UpdateWhere and ChangeDataSource work on it.
+        LinqIFSource = New LinqInstantFeedbackSourceSun(lQueryHelper)
         Properties.DataSource = LinqIFSource
     End Sub
 

@@ -394,6 +394,7 @@ namespace DevExpress.Xpo
         public XPQuery(IDataLayer dataLayer) : base(new Session(dataLayer)) { }
         IEnumerable<T> Load()
         {
+            if (zlozeny != null) return zlozeny();
             var ci = session.GetClassInfo(typeof(T));
             var objs = inTransaction ? session.GetObjectsInTransaction(ci, null, false) : session.GetObjects(ci, null, null, 0, false, false);
             return objs.Cast<object>().Where(o => !(o is PersistentBase pb && pb.IsDeleted)).Cast<T>();

@@ -12,27 +12,31 @@ using System.Linq.Expressions;
 
 namespace DevExpress.Xpo
 {
-    public partial class XPQuery<T> : IQueryable<T>
+    public partial class XPQuery<T> : IOrderedQueryable<T>
     {
         IQueryable<T> nacitane;
         IQueryable<T> Nacitane => nacitane ?? (nacitane = AsQueryable());
         Type IQueryable.ElementType => typeof(T);
         Expression IQueryable.Expression => Nacitane.Expression;
-        IQueryProvider IQueryable.Provider => new XPQueryProvider(Nacitane.Provider);
+        IQueryProvider IQueryable.Provider => new XPQueryProvider(Nacitane.Provider, session);
+        /// <summary>A query composed on another (XPO's operators give an XPQuery again: 041 GetZakazkyWhere casts Where's result so): its rows.</summary>
+        readonly Func<IEnumerable<T>> zlozeny;
+        internal XPQuery(Session session, Func<IEnumerable<T>> zlozeny) : base(session) { this.zlozeny = zlozeny; }
     }
 
     /// <summary>Runs the query's expression over the loaded objects, with member paths made safe for empty references.</summary>
     sealed class XPQueryProvider : IQueryProvider
     {
         readonly IQueryProvider vnutorny;
-        public XPQueryProvider(IQueryProvider vnutorny) { this.vnutorny = vnutorny; }
+        readonly Session session;
+        public XPQueryProvider(IQueryProvider vnutorny, Session session) { this.vnutorny = vnutorny; this.session = session; }
         public IQueryable CreateQuery(Expression expression)
         {
             var typ = expression.Type.GetInterfaces().Concat(new[] { expression.Type })
                 .First(i => i.IsGenericType && i.GetGenericTypeDefinition() == typeof(IEnumerable<>)).GetGenericArguments()[0];
             return (IQueryable)Activator.CreateInstance(typeof(XPQueryVysledok<>).MakeGenericType(typ), this, expression);
         }
-        public IQueryable<TElement> CreateQuery<TElement>(Expression expression) => new XPQueryVysledok<TElement>(this, expression);
+        public IQueryable<TElement> CreateQuery<TElement>(Expression expression) => new XPQuery<TElement>(session, () => Vyhodnot<TElement>(expression));
         public object Execute(Expression expression) => vnutorny.Execute(new BezpecneCesty().Visit(expression));
         public TResult Execute<TResult>(Expression expression) => vnutorny.Execute<TResult>(new BezpecneCesty().Visit(expression));
         internal IEnumerable<TElement> Vyhodnot<TElement>(Expression expression) => vnutorny.CreateQuery<TElement>(new BezpecneCesty().Visit(expression));
