@@ -67,6 +67,9 @@ Public Class bSearchLookUpEditLinq
     Public Sub SetDataSource(lQueryHelper As QueryHelper)
         View = Properties.View
         ' LinqIFSource must be assigned before this call; it is bound as it is.
+        ' s19d: the query given is the source's (nothing assigned it: the lookup had no rows, its picked Oid no object,
+        ' and UpdateWhere/ChangeDataSource, which change the source's query, found none).
+        If LinqIFSource Is Nothing Then LinqIFSource = New LinqInstantFeedbackSourceSun(lQueryHelper) Else LinqIFSource.QueryHelper = lQueryHelper
         Properties.DataSource = LinqIFSource
     End Sub
 

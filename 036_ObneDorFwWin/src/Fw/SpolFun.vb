@@ -49,7 +49,14 @@ Public Module SpolFun
         nb.NullValue = Nothing
         ' An emptied editor gives DBNull; a reference member takes Nothing (Mono's binding would set DBNull into it).
         AddHandler nb.Parse, Sub(o, e) If e.Value Is DBNull.Value AndAlso e.DesiredType IsNot Nothing AndAlso Not e.DesiredType.IsValueType Then e.Value = Nothing
-        c.DataBindings.Add(nb)
+        Try
+            c.DataBindings.Add(nb)
+        Catch ex As ArgumentException When clen.Contains(".")
+            ' s19d: Mono looks a member of a related object ("SkladKarta.Stav" of a list's item) up on that object, so
+            ' with none yet (a new line without its card) the binding cannot be made (.NET finds it by the member's
+            ' type); the editor stays unbound until it is bound again.
+            If c.DataBindings.Cast(Of Binding).Contains(nb) Then c.DataBindings.Remove(nb)
+        End Try
     End Sub
 
     ''' <summary>Fills a lookup with the rows of lDataSource showing lDisplayMember and the columns lStlpce, and binds its

@@ -156,7 +156,12 @@ namespace DevExpress.XtraEditors
         protected virtual void RaiseEditValueChanged()
         {
             Properties.RaiseEditValueChanged(this, EventArgs.Empty);
-            EditValueChanged?.Invoke(this, EventArgs.Empty);
+            // s19d: Mono's ControlBindingsCollection does not let go of a binding it removes (Clear/Remove), which
+            // still wrote the editor's new value into its old data source; as in .NET a removed binding hears no more.
+            var h = EditValueChanged;
+            if (h == null) return;
+            foreach (EventHandler d in h.GetInvocationList())
+                if (!(d.Target is Binding b) || DataBindings.Cast<Binding>().Contains(b)) d(this, EventArgs.Empty);
         }
         bool loaded;
         protected override void OnCreateControl() { base.OnCreateControl(); if (!loaded) { loaded = true; OnLoaded(); } }

@@ -302,7 +302,8 @@ namespace DevExpress.Utils
         public ImageCollectionStreamer ImageStream { get; set; }
         public Size ImageSize { get; set; } = new Size(16, 16);
         public Color TransparentColor { get; set; }
-        public ImageList.ImageCollection Images => list.Images;
+        public Images Images => images ?? (images = new Images(list.Images, this));
+        Images images;
         readonly ImageList list = new ImageList();
         public ImageList ImageList => list;
         // An absent image (resources without their images) takes a blank one, so image indexes stay in step.
