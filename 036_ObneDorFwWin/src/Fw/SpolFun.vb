@@ -52,7 +52,7 @@ Public Module SpolFun
         Try
             c.DataBindings.Add(nb)
         Catch ex As ArgumentException When clen.Contains(".")
-            ' s19d: Mono looks a member of a related object ("SkladKarta.Stav" of a list's item) up on that object, so
+            ' Mono looks a member of a related object ("SkladKarta.Stav" of a list's item) up on that object, so
             ' with none yet (a new line without its card) the binding cannot be made (.NET finds it by the member's
             ' type); the editor stays unbound until it is bound again.
             If c.DataBindings.Cast(Of Binding).Contains(nb) Then c.DataBindings.Remove(nb)
