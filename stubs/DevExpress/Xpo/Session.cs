@@ -772,8 +772,6 @@ namespace DevExpress.Xpo
             var cur = m.GetValue(o); if (o is PersistentBase pbs) pendingStored.Add(Tuple.Create(pbs, m, cur));
             if (rt != null) v = cur == null ? null : (object)new PendingKey(this, cur);
             else v = m.Converter != null ? m.Converter.ConvertToStorageType(cur) : cur;
-            // XPO stores an empty date (DateTime.MinValue) as NULL and reads NULL back as it.
-            if (v is DateTime d && d == DateTime.MinValue) v = null;
             st.Operands.Add(col); st.Parameters.Add(new ParameterValue { Value = v });
         }
         sealed class PendingKey { public readonly Session S; public readonly object Obj; public PendingKey(Session s, object o) { S = s; Obj = o; } }
