@@ -25,52 +25,7 @@ Public Class PamVypocetMzdyTesty
                     Sub(okno)
                         rok = CInt(s.AppData.ROT.AppRok.Rok)
                         mesiac = s.AppData.ROT.Obdobie
-                        ' The insurers with their rates and the tax bands, as the payroll data set-up fills them in code
-                        ' (DatoveFunkciePAM.ImportCiselnikovStatistikaPam, whose other lists come from data files not here).
-                        Using uow As New UnitOfWorkEcoSun(s.AppData)
-                            If uow.FindObject(Of tStat)(CriteriaOperator.Parse("Skratka2=?", "SK")) Is Nothing Then
-                                Dim sk As New tStat(uow) With {.Skratka2 = "SK", .Stat = "Slovensko"}
-                                uow.CommitChanges()
-                            End If
-                            Using df As New DatoveFunkciePAM(uow)
-                                df.ImportCiselnikovStatistikaPam(s.AppData, New KonverzieEcosun(s.AppData, EcoSpustit.Vsetko))
-                            End Using
-                        End Using
-                        Using uow As New UnitOfWorkEcoSun(s.AppData)
-                            ' The monthly wage item (its main item counts to the gross wage and to every insurance base and
-                            ' the tax base) and the employment kind the code lists of the payroll set-up hold.
-                            Dim hlavna As New tDefiniciaMzdovaPolozka(uow) With {.Kod = "M002", .Nazov = "Základná mzda", .HlavnaMzdovaPolozka = True,
-                                .PlatnostOd = New Date(1990, 1, 1), .HrubaMzda = True, .MinimalnaMzda = True, .ZakladDane = True, .Zdravotne = True, .Nemocenske = True,
-                                .Starobne = True, .Invalidne = True, .VNezamestnanosti = True, .Urazove = True, .Garancne = True, .RezervnyFond = True,
-                                .TlacNaPasku = True, .ZnamienkoPaska = "+"}
-                            Dim vstupna As New tDefiniciaMzdovaPolozka(uow) With {.Kod = "M002", .Nazov = "Mesačná mzda", .RodicMzdovejPolozky = hlavna,
-                                .PlatnostOd = New Date(1990, 1, 1), .Viditelnost = enumViditelnostMzdovychPoloziek.Vstupné_kmeňové,
-                                .SposobVypoctuVstupneMzdove = enumSposobVypoctuZakladnejMzdovejZlozky.Mesačná_čiastka}
-                            ' The payroll settings of the month (the year's minimum wage) and the garnishment constants, which
-                            ' hold the payroll lock of the month.
-                            Dim nastavenia As New tNastaveniaPamGlobal(uow) With {.Rok = rok, .Mesiac = mesiac, .MinimalnaMzda = 915D, .MinHodinovaTarifa = 5.259D}
-                            Dim konstanty As New tPamZrazkyKonstanty(uow) With {.PlatnostOd = New Date(rok, 1, 1)}
-                            Dim rlfo As New tcisDruhRLFO(uow) With {.TypZamestnancaSP = "ZEC", .TypZamestnancaSPcislo = 1, .Popis = "Zamestnanec s pravidelným príjmom"}
-                            uow.CommitChanges()
-                        End Using
-                        s.AppData.SpolocneAppData.Moduly.Pam = True
-                        Using uow As New UnitOfWorkEcoSun(s.AppData)
-                            Dim sp = uow.FindObject(Of tSocPoistovna)(CriteriaOperator.Parse("Nazov=?", "Sociálna poisťovňa"))
-                            Dim zp = uow.FindObject(Of tZdravPoistovna)(CriteriaOperator.Parse("ZpKodPoistovne=?", "25"))
-                            Dim kmen As New tPamKmen(uow) With {.Meno = "Ján", .Priezvisko = "Novák", .RodneCislo = "8503120010", .DatumNarodenia = New Date(1985, 3, 12), .SocPoistovna = sp}
-                            kmen.PamKmenParametre.ZdravotnaPoist = zp
-                            kmen.PamKmenParametre.ZdravotnyStav = enumZdravotnyStav.Dobrý_zdravotný_stav
-                            Dim pomer As New tPamPracovnyPomer(uow) With {.Zamestnanec = kmen, .Zaciatok = New Date(rok, 1, 1), .Cislo = 1}
-                            pomer.DruhZamestnania = New tcisDruhZamestnania(uow) With {.DruhZamestnania = "000", .Popis = "Zamestnanec"}
-                            pomer.Parametre.DruhPracovnehoPomeru = enumDruhPracovnehoPomeru.Mesačne_odmeňovaný
-                            pomer.Parametre.UvazokHodin = 40D
-                            pomer.Parametre.DruhRLFO = New XPCollection(Of tcisDruhRLFO)(uow).FirstOrDefault()
-                            ' The wage's validity ends with the year: an open end (an empty date) is stored as a date, not as
-                            ' NULL, by the data layer stand-in, and the computation reads open items by IsNull(PlatnostDo).
-                            Dim mzda As New tPamMzdove(uow) With {.PamPracovnyPomer = pomer, .Ciastka = 1500D, .PlatnostOd = New Date(rok, 1, 1), .PlatnostDo = New Date(rok, 12, 31),
-                                .MzdovaPolozka = uow.FindObject(Of tDefiniciaMzdovaPolozka)(CriteriaOperator.Parse("Kod=? And Not IsNull(RodicMzdovejPolozky)", "M002"))}
-                            uow.CommitChanges()
-                        End Using
+                        ZadajZamestnancaSMzdou(s, rok, mesiac)
                         Dim menu = ZapniPam(s, okno)
                         menu.BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(i) i.Name = "BarButtonItemVypocetMiezd").PerformClick()
                         Application.DoEvents()
@@ -98,6 +53,59 @@ Public Class PamVypocetMzdyTesty
                 ' Net = gross - contributions - tax.
                 Assert.Equal(1500D - 216D - 243.96D, vypocet.CistyPrijem)
             End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The payroll set-up and Ján Novák's employment with the monthly wage M002 of 1,500.00 (see the test above): the
+    ''' insurers with their rates and the tax bands, the wage item, the month's payroll settings, the garnishment constants.
+    ''' </summary>
+    Friend Shared Sub ZadajZamestnancaSMzdou(s As EcoSunStart, rok As Integer, mesiac As Integer)
+        ' The insurers with their rates and the tax bands, as the payroll data set-up fills them in code
+        ' (DatoveFunkciePAM.ImportCiselnikovStatistikaPam, whose other lists come from data files not here).
+        Using uow As New UnitOfWorkEcoSun(s.AppData)
+            If uow.FindObject(Of tStat)(CriteriaOperator.Parse("Skratka2=?", "SK")) Is Nothing Then
+                Dim sk As New tStat(uow) With {.Skratka2 = "SK", .Stat = "Slovensko"}
+                uow.CommitChanges()
+            End If
+            Using df As New DatoveFunkciePAM(uow)
+                df.ImportCiselnikovStatistikaPam(s.AppData, New KonverzieEcosun(s.AppData, EcoSpustit.Vsetko))
+            End Using
+        End Using
+        Using uow As New UnitOfWorkEcoSun(s.AppData)
+            ' The monthly wage item (its main item counts to the gross wage and to every insurance base and
+            ' the tax base) and the employment kind the code lists of the payroll set-up hold.
+            Dim hlavna As New tDefiniciaMzdovaPolozka(uow) With {.Kod = "M002", .Nazov = "Základná mzda", .HlavnaMzdovaPolozka = True,
+                .PlatnostOd = New Date(1990, 1, 1), .HrubaMzda = True, .MinimalnaMzda = True, .ZakladDane = True, .Zdravotne = True, .Nemocenske = True,
+                .Starobne = True, .Invalidne = True, .VNezamestnanosti = True, .Urazove = True, .Garancne = True, .RezervnyFond = True,
+                .TlacNaPasku = True, .ZnamienkoPaska = "+"}
+            Dim vstupna As New tDefiniciaMzdovaPolozka(uow) With {.Kod = "M002", .Nazov = "Mesačná mzda", .RodicMzdovejPolozky = hlavna,
+                .PlatnostOd = New Date(1990, 1, 1), .Viditelnost = enumViditelnostMzdovychPoloziek.Vstupné_kmeňové,
+                .SposobVypoctuVstupneMzdove = enumSposobVypoctuZakladnejMzdovejZlozky.Mesačná_čiastka}
+            ' The payroll settings of the month (the year's minimum wage) and the garnishment constants, which
+            ' hold the payroll lock of the month.
+            Dim nastavenia As New tNastaveniaPamGlobal(uow) With {.Rok = rok, .Mesiac = mesiac, .MinimalnaMzda = 915D, .MinHodinovaTarifa = 5.259D}
+            Dim konstanty As New tPamZrazkyKonstanty(uow) With {.PlatnostOd = New Date(rok, 1, 1)}
+            Dim rlfo As New tcisDruhRLFO(uow) With {.TypZamestnancaSP = "ZEC", .TypZamestnancaSPcislo = 1, .Popis = "Zamestnanec s pravidelným príjmom"}
+            uow.CommitChanges()
+        End Using
+        s.AppData.SpolocneAppData.Moduly.Pam = True
+        Using uow As New UnitOfWorkEcoSun(s.AppData)
+            Dim sp = uow.FindObject(Of tSocPoistovna)(CriteriaOperator.Parse("Nazov=?", "Sociálna poisťovňa"))
+            Dim zp = uow.FindObject(Of tZdravPoistovna)(CriteriaOperator.Parse("ZpKodPoistovne=?", "25"))
+            Dim kmen As New tPamKmen(uow) With {.Meno = "Ján", .Priezvisko = "Novák", .RodneCislo = "8503120010", .DatumNarodenia = New Date(1985, 3, 12), .SocPoistovna = sp}
+            kmen.PamKmenParametre.ZdravotnaPoist = zp
+            kmen.PamKmenParametre.ZdravotnyStav = enumZdravotnyStav.Dobrý_zdravotný_stav
+            Dim pomer As New tPamPracovnyPomer(uow) With {.Zamestnanec = kmen, .Zaciatok = New Date(rok, 1, 1), .Cislo = 1}
+            pomer.DruhZamestnania = New tcisDruhZamestnania(uow) With {.DruhZamestnania = "000", .Popis = "Zamestnanec"}
+            pomer.Parametre.DruhPracovnehoPomeru = enumDruhPracovnehoPomeru.Mesačne_odmeňovaný
+            pomer.Parametre.UvazokHodin = 40D
+            pomer.Parametre.DruhRLFO = New XPCollection(Of tcisDruhRLFO)(uow).FirstOrDefault()
+            ' The wage's validity ends with the year: an open end (an empty date) is stored as a date, not as
+            ' NULL, by the data layer stand-in, and the computation reads open items by IsNull(PlatnostDo).
+            Dim mzda As New tPamMzdove(uow) With {.PamPracovnyPomer = pomer, .Ciastka = 1500D, .PlatnostOd = New Date(rok, 1, 1), .PlatnostDo = New Date(rok, 12, 31),
+                .MzdovaPolozka = uow.FindObject(Of tDefiniciaMzdovaPolozka)(CriteriaOperator.Parse("Kod=? And Not IsNull(RodicMzdovejPolozky)", "M002"))}
+            uow.CommitChanges()
         End Using
     End Sub
 End Class

@@ -715,7 +715,10 @@ namespace DevExpress.Xpo
                 {
                     // statements for new objects with database identities run one by one so later rows can refer to them
                     var batch = new List<ModificationStatement>();
-                    foreach (var s in statements)
+                    // otherwise, as in XPO, the flush's statements go to the database together, in one transaction: a failing one
+                    // (a locking conflict the program merges and commits again) leaves none of them stored
+                    if (identities.Count == 0) { statements.ForEach(RefreshReferenceParameters); DataLayer.ModifyData(statements.ToArray()); }
+                    else foreach (var s in statements)
                     {
                         if (s is InsertStatement ins && ins.IdentityParameter != null)
                         {
