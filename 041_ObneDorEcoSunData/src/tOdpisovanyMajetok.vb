@@ -215,7 +215,7 @@ Public Class tOdpisovanyMajetok
         ' An unlocked existing year starts from its opening balance. A disposal uses only that
         ' balance. Other movements add their amount, and with PrepocetMano_27_8_2023 also the
         ' movements already booked in the year.
-        If RocnyOdpis IsNot Nothing AndAlso PocitatOdRoku = 0 And RocnyOdpis.ZamknutyDanovy = False Then
+        If RocnyOdpis IsNot Nothing AndAlso PocitatOdRoku = 0 AndAlso RocnyOdpis.ZamknutyDanovy = False Then
             If pohyb.JeVyradenie Then AktualnyZostatok = RocnyOdpis.PociatocnyZostatokDanovy Else _
                 AktualnyZostatok = If(PrepocetMano_27_8_2023 = True, RocnyOdpis.PociatocnyZostatokDanovy + pohyb.Ciastka + RocnyOdpis.PohybyDanove, RocnyOdpis.PociatocnyZostatokDanovy + pohyb.Ciastka)
         End If

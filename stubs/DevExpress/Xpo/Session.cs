@@ -172,6 +172,7 @@ namespace DevExpress.Xpo
         readonly List<object> toDelete = new List<object>();
         internal int loadingDepth;
         bool inTransaction, committing;
+        bool commitAgain; // a commit asked for from OnSaved of the flush under way (the asset card's depreciation plan)
         IDisposable[] disposeOnDisconnect;
         IDataLayer dataLayer; IObjectLayer objectLayer;
         string connectionString; IDbConnection connection;
@@ -632,7 +633,8 @@ namespace DevExpress.Xpo
 
         public void FlushChanges()
         {
-            if (committing) return;
+            if (committing) { commitAgain = true; return; }
+            commitAgain = false;
             BeforeFlushChanges?.Invoke(this, new SessionManipulationEventArgs(this));
             committing = true; pendingStored.Clear();
             var saved = new List<object>(); var deleted = new List<object>();
@@ -759,6 +761,8 @@ namespace DevExpress.Xpo
                 if (!a.Handled) throw;
             }
             finally { committing = false; }
+            // what OnSaved made and committed is stored once the flush under way is done
+            if (commitAgain && (toSave.Count > 0 || toDelete.Count > 0)) FlushChanges();
         }
         /// <summary>Whether updates carry every member (not only the modified ones).</summary>
         protected virtual bool TrackAllMembers => false;
