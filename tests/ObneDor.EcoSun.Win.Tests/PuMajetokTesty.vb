@@ -8,11 +8,12 @@ Public Class PuMajetokTesty
     ''' <summary>
     ''' The main window holds 012's bridge under the PU key, which registers the module's windows (as PuOknaTesty), and
     ''' opens "Odpisovaný majetok" as its menu item does (GridOdpisovanyMajetok). Nový opens the asset card
-    ''' (EditOdpisovanyMajetok): the user enters its name and kind (1-13, computers) and saves it. On the list's
-    ''' "Pohyby" tab, Nový opens EditPohybMajetok: the placing into use (01) on 15 April of the year, 3600.00, tax and
-    ''' accounting group 1, straight-line, prorated first year. Saving it lets the card build its plan
-    ''' (tOdpisovanyMajetok.PrepocetOdpisov): group 1 depreciates over 4 years, so 900.00 a year, 9/12 of it (675.00)
-    ''' in the first year from April and the remaining 225.00 in the fifth.
+    ''' (EditOdpisovanyMajetok): the user enters its name and kind (1-13, computers); on the card's "Pohyby" tab, Nový
+    ''' opens EditPohybMajetok: the placing into use (01) on 15 April of the year, 3600.00, tax and accounting group 1,
+    ''' straight-line, prorated first year. Saving the card lets it build its plan (tPohybMajetok.OnSaved,
+    ''' tOdpisovanyMajetok.PrepocetOdpisov): group 1 depreciates over 4 years, so 900.00 a year, 9/12 of it (675.00) in
+    ''' the first year from April and the remaining 225.00 in the fifth. (The accounting plan and its monthly records,
+    ''' which the period's posting takes, are computed only with the PU licence; demo mode has none.)
     ''' </summary>
     <Fact>
     Public Sub OdpisovanyMajetok_Zaradenie_VytvoriOdpisovyPlan()
