@@ -117,10 +117,18 @@ Public Module SpolFun
                                         ByVal lStlpce As String(), Optional ByVal lEditCollection As Object = Nothing, Optional ByVal lSirkaPopup As Integer = 0,
                                         Optional ByVal lVyska As Integer = -1, Optional ByVal lVlastnostEditora As String = "EditValue")
         NastavLookUp(lLookUpEdit, lDisplayMember, lView, lDataMember, lStlpce, lSirkaPopup)
+        Dim view = TryCast(lView, XPView), edit = TryCast(lLookUpEdit, LookUpEditBase)
+        ' Bound through EditValueObject, the lookup holds the row's key and fetches its object by it (bLookUpEditBase's
+        ' XpViewSun path, taken in its object mode), as BindSearchLookUpEditLinq sets it for a query.
+        Dim objekt = TryCast(lLookUpEdit, bLookUpEditBase)
+        If lVlastnostEditora = "EditValueObject" AndAlso objekt IsNot Nothing AndAlso view?.ObjectClassInfo?.KeyProperty IsNot Nothing Then
+            objekt.jeLinq = True
+            objekt.EditValueObjectType = view.ObjectClassInfo.ClassType
+            objekt.Properties.ValueMember = view.ObjectClassInfo.KeyProperty.Name
+        End If
         Naviaz(lLookUpEdit, If(String.IsNullOrEmpty(lVlastnostEditora), "EditValue", lVlastnostEditora), lEditCollection, lDataMember)
         ' s19f: a member ending in "!" holds the object the view's row stands for (as _frmEditDetail's NaviazViewNaObjekt
         ' does for the edited object): the lookup's value is the row's key, the member the object of the view's session.
-        Dim view = TryCast(lView, XPView), edit = TryCast(lLookUpEdit, LookUpEditBase)
         If Not If(lDataMember, "").EndsWith("!") OrElse view?.ObjectClassInfo?.KeyProperty Is Nothing OrElse edit Is Nothing OrElse edit.DataBindings.Count = 0 Then Return
         Dim kluc = view.ObjectClassInfo.KeyProperty.Name
         If view.Properties.Count = 0 Then
@@ -129,6 +137,7 @@ Public Module SpolFun
             Next
         End If
         edit.Properties.ValueMember = kluc
+        If objekt?.jeLinq Then Return
         AddHandler edit.DataBindings(0).Format, Sub(s, e) If TypeOf e.Value Is PersistentBase Then e.Value = view.Session.GetKeyValue(e.Value)
         AddHandler edit.DataBindings(0).Parse, Sub(s, e) e.Value = If(ObneDor.Fw.Data.DataSpolFun.MaHodnotu(e.Value), view.Session.GetObjectByKey(view.ObjectClassInfo, e.Value), Nothing)
     End Sub

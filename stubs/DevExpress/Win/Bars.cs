@@ -408,6 +408,9 @@ namespace DevExpress.XtraBars
         internal BarItemLinkCollection Owner;
         public new void AddRange(IEnumerable<LinkPersistInfo> infos) { foreach (var i in infos) Add(i); }
         public new void Add(LinkPersistInfo i) { base.Add(i); if (i.Item != null) Owner?.AddFromInfo(i); }
+        // A designer inserts a link among those of a base form's bar (EditDennik's BarHlavny: at 4); the stand-in keeps
+        // links a base form added in code out of this list, so the position is taken among the bar's links.
+        public new void Insert(int index, LinkPersistInfo i) { base.Insert(Math.Max(0, Math.Min(index, Count)), i); if (i.Item != null) Owner?.InsertFromInfo(index, i); }
     }
     public partial class BarItemLink
     {
@@ -460,7 +463,8 @@ namespace DevExpress.XtraBars
         public PopupMenu OwnerMenu { get; }
         public event CollectionChangeEventHandler CollectionChanged;
         internal void Changed() { CollectionChanged?.Invoke(this, new CollectionChangeEventArgs(CollectionChangeAction.Refresh, null)); OwnerBar?.Rebuild(); }
-        internal void AddFromInfo(LinkPersistInfo i) { var l = MakeLink(i.Item); l.BeginGroup = i.BeginGroup; l.Visible = i.Visible; if (i.UserCaption != null && (i.UserDefine & BarLinkUserDefines.Caption) != 0) l.UserCaption = i.UserCaption; l.UserDefine = i.UserDefine; l.UserWidth = i.UserWidth; l.UserPaintStyle = i.UserPaintStyle; links.Add(l); i.Item.Links.Add(l); Changed(); }
+        internal void AddFromInfo(LinkPersistInfo i) => InsertFromInfo(links.Count, i);
+        internal void InsertFromInfo(int index, LinkPersistInfo i) { var l = MakeLink(i.Item); l.BeginGroup = i.BeginGroup; l.Visible = i.Visible; if (i.UserCaption != null && (i.UserDefine & BarLinkUserDefines.Caption) != 0) l.UserCaption = i.UserCaption; l.UserDefine = i.UserDefine; l.UserWidth = i.UserWidth; l.UserPaintStyle = i.UserPaintStyle; links.Insert(Math.Max(0, Math.Min(index, links.Count)), l); i.Item.Links.Add(l); Changed(); }
         BarItemLink MakeLink(BarItem item) { if (item.Manager == null) item.Manager = OwnerBar?.Manager ?? OwnerItem?.Manager ?? OwnerMenu?.Manager; return item is BarCheckItem ? new BarCheckItemLink(item, this) : new BarItemLink(item, this); }
         public int Count => links.Count;
         public BarItemLink this[int i] => links[i];

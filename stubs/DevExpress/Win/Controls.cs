@@ -313,7 +313,7 @@ namespace DevExpress.XtraEditors.Controls
         public int Add(object value, string description, CheckState state, bool enabled) => Add(new CheckedListBoxItem(value, description, state, enabled));
         public int Add(object value, CheckState state) => Add(new CheckedListBoxItem(value, state));
         public int Add(object value, CheckState state, bool enabled) => Add(new CheckedListBoxItem(value, state) { Enabled = enabled });
-        public void AddRange(CheckedListBoxItem[] items) { foreach (var i in items) List.Add(i); Changed(); }
+        public void AddRange(CheckedListBoxItem[] items) { foreach (var i in items ?? new CheckedListBoxItem[0]) List.Add(i); Changed(); }
         public List<object> GetCheckedValues() => this.Cast<CheckedListBoxItem>().Where(i => i.CheckState == CheckState.Checked).Select(i => i.Value).ToList();
         public void AddEnum(Type enumType)
         {
