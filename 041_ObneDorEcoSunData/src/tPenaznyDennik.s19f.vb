@@ -1,6 +1,6 @@
 Imports ObneDor.Fw.Data
 
-' s19f: the money journal item's own reaction to what the user enters, which no file of the first commit holds, written
+' The money journal item's own reaction to what the user enters, which no file of the first commit holds, written
 ' from its callers: NastavPoliaDPH, InicializujPoliaDPH and NastavPohybyPrijemCM/VydajCM (the document's direction,
 ' kind and number, the VAT split and the totals; nothing else calls the first two) and 014 EditPenaznyDennikBase
 ' (VytvorCenoveVyrovnanie sets an amount with the application logic off "so the item's own logic does not react",

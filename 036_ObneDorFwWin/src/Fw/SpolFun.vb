@@ -127,7 +127,7 @@ Public Module SpolFun
             objekt.Properties.ValueMember = view.ObjectClassInfo.KeyProperty.Name
         End If
         Naviaz(lLookUpEdit, If(String.IsNullOrEmpty(lVlastnostEditora), "EditValue", lVlastnostEditora), lEditCollection, lDataMember)
-        ' s19f: a member ending in "!" holds the object the view's row stands for (as _frmEditDetail's NaviazViewNaObjekt
+        ' A member ending in "!" holds the object the view's row stands for (as _frmEditDetail's NaviazViewNaObjekt
         ' does for the edited object): the lookup's value is the row's key, the member the object of the view's session.
         If Not If(lDataMember, "").EndsWith("!") OrElse view?.ObjectClassInfo?.KeyProperty Is Nothing OrElse edit Is Nothing OrElse edit.DataBindings.Count = 0 Then Return
         Dim kluc = view.ObjectClassInfo.KeyProperty.Name

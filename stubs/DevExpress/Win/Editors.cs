@@ -156,7 +156,7 @@ namespace DevExpress.XtraEditors
         protected virtual void RaiseEditValueChanged()
         {
             Properties.RaiseEditValueChanged(this, EventArgs.Empty);
-            // s19d: Mono's ControlBindingsCollection does not let go of a binding it removes (Clear/Remove), which
+            // Mono's ControlBindingsCollection does not let go of a binding it removes (Clear/Remove), which
             // still wrote the editor's new value into its old data source; as in .NET a removed binding hears no more.
             var h = EditValueChanged;
             if (h == null) return;

@@ -1,4 +1,4 @@
-// s19d: DevExpress.Utils.Images, the image list of an ImageCollection (ImageCollection.Images). The designers load the
+// DevExpress.Utils.Images, the image list of an ImageCollection (ImageCollection.Images). The designers load the
 // images from ImageStream and then name them (Images.SetKeyName(i, name)); the plain .resx files hold no images, so
 // naming a position the stream did not fill first fills it with a blank image (002's shop sale window, its coin panel
 // and daily closing, 014's time measuring). Handed on to the collection's Windows Forms ImageList.

@@ -1,4 +1,4 @@
-// s19d: XPO's "Member!" binding path: as in XPO, "X!" names the reference member X itself (the object, where "X"
+// XPO's "Member!" binding path: as in XPO, "X!" names the reference member X itself (the object, where "X"
 // alone may be shown by its text). Windows Forms finds a binding's member among the current item's properties
 // (TypeDescriptor.GetProperties(item).Find), so the persistent classes' type descriptor finds "X!" as X (002's shop
 // sale window binds its unit lookup so: DataBindings.Add("EditValue", Paragon.Polozky, "MJ!")). Only found by name:

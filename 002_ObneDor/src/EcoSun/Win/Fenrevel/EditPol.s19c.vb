@@ -5,7 +5,7 @@ Namespace EcoSun.Win.Fenrevel
     Partial Public Class EditPol
 
         ''' <summary>
-        ''' s19c, from its name and the item windows' handlers of the same event (EditPolVE's TypJZO, EditPolVIPozicieSarze's
+        ''' Written from its name and the item windows' handlers of the same event (EditPolVE's TypJZO, EditPolVIPozicieSarze's
         ''' original position): the card picked in the card lookup is the line's stock card, whichever of the lookup's
         ''' bindings wrote it, before EditValueChanged's deferred card change (SearchLookUpEditKarta_EditValueChanged) reads
         ''' the line's card. An emptied lookup leaves the line to that handler.

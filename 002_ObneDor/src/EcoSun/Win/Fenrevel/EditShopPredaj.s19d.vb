@@ -6,7 +6,7 @@ Namespace EcoSun.Win.Fenrevel
 Partial Public Class EditShopPredaj
 
     ''' <summary>
-    ''' s19d: the card search box of the alternative entry (PocitacShop.AlternativneZadanie): a card picked there (its
+    ''' The card search box of the alternative entry (PocitacShop.AlternativneZadanie): a card picked there (its
     ''' EditValue is the card's Oid) is looked up directly, as PolozkaVyhladat's pKartaOid path is written for; clearing
     ''' the box (OdBinduj) searches nothing. Nothing joined this handler.
     ''' </summary>
