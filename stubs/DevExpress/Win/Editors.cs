@@ -640,6 +640,8 @@ namespace DevExpress.XtraEditors
     {
         NumericUpDown Num => inner as NumericUpDown;
         bool numUpdating;
+        // s20b: a new spin editor holds 0 (as the designer's written EditValue = 0 shows), so setting 0 changes nothing.
+        public SpinEdit() { SetEditValueSilently(0m); }
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemSpinEdit();
         protected override Control CreateInnerControl()
         {
