@@ -10,7 +10,8 @@ Public Class ShopPredajTesty
     ''' This computer's register (tFiskalPokladna of the computer's ID) is set to the fiscal printer emulator (040), as
     ''' the shop settings of the computer are (FiscalTyp Emulator, its folder, the classic screen, the card search box
     ''' of the alternative entry). SHOP -> "Predaj cez pokladňu" opens GridShopPredaj; Nový opens the classic sale
-    ''' window (EditShopPredajKlasik). The card "Minerálka 1,5 l" is picked in the window's card search box, the line
+    ''' window (EditShopPredajKlasik). A 13-digit code no card has, entered in the search field, is reported as an EAN not
+    ''' found (ShopPredajNenajdenyEAN, the computer's warning setting on) and adds no line. The card "Minerálka 1,5 l" is picked in the window's card search box, the line
     ''' added (Pridať), the next line's entry dropped (Zrušiť) and the receipt closed (Uzatvoriť): the payment window takes cash for the whole sum (Hotovosť,
     ''' Uhradiť; 6,15 € needs no 5-cent rounding). The receipt is then in the database closed ("U"), with its line, its total and one cash payment of
     ''' the total, and the emulator's journal holds the printed receipt with the item and the sum.
@@ -19,7 +20,7 @@ Public Class ShopPredajTesty
     Public Sub PredajJednejKartyZaHotovost_NaEmulatore_UlozenyAVytlaceny()
         Dim emulator = Path.Combine(Path.GetTempPath(), "emulator-" & Guid.NewGuid().ToString("N"))
         Dim kartaOid As Guid
-        Dim otvorene As Boolean = False, uhradene As Boolean = False
+        Dim otvorene As Boolean = False, uhradene As Boolean = False, nenajdeny As Boolean = False
         Dim chyba As Exception = Nothing
         Dim pravidla As New List(Of String)
         Using s As New EcoSunStart()
@@ -48,6 +49,7 @@ Public Class ShopPredajTesty
                             .EmulatorRezim = FiscalEcoSun.eEmulatorRezim.SK
                             .ObrazovkaTyp = FiscalEcoSun.eTypObrazovky.Klasicka
                             .AlternativneZadanie = True
+                            .VarovanieNenajdenyEAN = True
                         End With
                         If Not bMDIMain.Okna.ContainsKey("BarShopPredajPokladna") Then
                             MostikyWinEcosun.Instance.MostikFenrevel.InitMdiOkna(s.AppWin)
@@ -61,6 +63,10 @@ Public Class ShopPredajTesty
                                                                    pravidla.Add("ShopPredajHeslo: " & f.Text)
                                                                    Prvok(Of DevExpress.XtraEditors.SimpleButton)(f, "cmdZrusit").PerformClick()
                                                                End Sub)
+                        Using KedSaOtvori(Of ShopPredajNenajdenyEAN)(Sub(f)
+                                                                         nenajdeny = True
+                                                                         f.Close()
+                                                                     End Sub)
                         Using KedSaOtvori(Of ShopPredajKVydaniu5c)(
                             Sub(f)
                                 uhradene = True
@@ -74,6 +80,18 @@ Public Class ShopPredajTesty
                                 Sub(f)
                                     otvorene = True
                                     Try
+                                        ' A code no card has (a 13-digit EAN), typed in the search field and entered: the
+                                        ' sale screen warns that the EAN was not found and drops the entry (no line).
+                                        Dim vyhladat = Prvok(Of DevExpress.XtraEditors.BaseEdit)(f, "bButtonEditVyhladat")
+                                        f.Activate()
+                                        Application.DoEvents()
+                                        vyhladat.Focus()
+                                        Application.DoEvents()
+                                        vyhladat.EditValue = "8588000000001"
+                                        Application.DoEvents()
+                                        ' Enter, as the form's key handling gets it.
+                                        GetType(Form).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {New Message(), Keys.Enter})
+                                        Application.DoEvents()
                                         ' The card is picked in the search box (its value is the card's Oid).
                                         Prvok(Of DevExpress.XtraEditors.BaseEdit)(f, "BSearchLookUpEditKartaVyhladat").EditValue = kartaOid
                                         Application.DoEvents()
@@ -99,11 +117,13 @@ Public Class ShopPredajTesty
                             End Using
                         End Using
                         End Using
+                        End Using
                     End Sub)
             End Using
             If chyba IsNot Nothing Then Throw New Exception("the sale failed; messages: " & String.Join(" | ", s.Hlasky), chyba)
             Assert.True(otvorene, "the sale window did not open; messages: " & String.Join(" | ", s.Hlasky))
             Assert.True(uhradene, "the payment window did not open; messages: " & String.Join(" | ", s.Hlasky))
+            Assert.True(nenajdeny, "the unknown EAN was not reported")
             Assert.Empty(pravidla)
             Using uow As New UnitOfWorkEcoSun(s.AppData)
                 Dim paragon = New XPQuery(Of tParagon)(uow).SingleOrDefault()

@@ -294,7 +294,8 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool IsDetailView => ParentView != null;
         public bool IsLoading => false;
         public bool IsDisposing => false;
-        public bool IsFocusedView => true;
+        // s20b: the view has the keyboard focus (the forms' key handling asks it to tell the grid from their other editors).
+        public bool IsFocusedView => GridControl?.ContainsFocus ?? false;
         public bool IsDefaultState => true;
         public bool IsVisible => GridControl?.Visible ?? false;
         public bool IsServerMode => false;
