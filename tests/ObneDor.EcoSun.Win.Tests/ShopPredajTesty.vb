@@ -12,15 +12,17 @@ Public Class ShopPredajTesty
     ''' of the alternative entry). SHOP -> "Predaj cez pokladňu" opens GridShopPredaj; Nový opens the classic sale
     ''' window (EditShopPredajKlasik). A 13-digit code no card has, entered in the search field, is reported as an EAN not
     ''' found (ShopPredajNenajdenyEAN, the computer's warning setting on) and adds no line. The card "Minerálka 1,5 l" is picked in the window's card search box, the line
-    ''' added (Pridať), the next line's entry dropped (Zrušiť) and the receipt closed (Uzatvoriť): the payment window takes cash for the whole sum (Hotovosť,
-    ''' Uhradiť; 6,15 € needs no 5-cent rounding). The receipt is then in the database closed ("U"), with its line, its total and one cash payment of
-    ''' the total, and the emulator's journal holds the printed receipt with the item and the sum.
+    ''' added (Pridať), the next line's entry dropped (Zrušiť), a 20 % discount given on the receipt (Alt+I from the empty
+    ''' search field, the shop's default individual discount, OK) and the receipt closed (Uzatvoriť): the payment window
+    ''' takes cash for the whole sum (Hotovosť, Uhradiť). The receipt is then in the database closed ("U"), with its line,
+    ''' its discounted total, the cash payment and its 5-cent rounding, and the emulator's journal holds the printed
+    ''' receipt with the item and the sum.
     ''' </summary>
     <Fact>
     Public Sub PredajJednejKartyZaHotovost_NaEmulatore_UlozenyAVytlaceny()
         Dim emulator = Path.Combine(Path.GetTempPath(), "emulator-" & Guid.NewGuid().ToString("N"))
         Dim kartaOid As Guid
-        Dim otvorene As Boolean = False, uhradene As Boolean = False, nenajdeny As Boolean = False
+        Dim otvorene As Boolean = False, uhradene As Boolean = False, nenajdeny As Boolean = False, zlava As Boolean = False
         Dim chyba As Exception = Nothing
         Dim pravidla As New List(Of String)
         Using s As New EcoSunStart()
@@ -51,6 +53,8 @@ Public Class ShopPredajTesty
                             .AlternativneZadanie = True
                             .VarovanieNenajdenyEAN = True
                         End With
+                        s.AppData.Nastavenia.GlobalShop.ZlavaIndividualnaZapnuta = True
+                        s.AppData.Nastavenia.GlobalShop.ZlavaIndividualnaDefault = 20D
                         If Not bMDIMain.Okna.ContainsKey("BarShopPredajPokladna") Then
                             MostikyWinEcosun.Instance.MostikFenrevel.InitMdiOkna(s.AppWin)
                         End If
@@ -67,6 +71,10 @@ Public Class ShopPredajTesty
                                                                          nenajdeny = True
                                                                          f.Close()
                                                                      End Sub)
+                        Using KedSaOtvori(Of ShopPredajZlava)(Sub(f)
+                                                                  zlava = True
+                                                                  Prvok(Of DevExpress.XtraEditors.SimpleButton)(f, "cmdOK").PerformClick()
+                                                              End Sub)
                         Using KedSaOtvori(Of ShopPredajKVydaniu5c)(
                             Sub(f)
                                 uhradene = True
@@ -100,6 +108,14 @@ Public Class ShopPredajTesty
                                         ' The next line's entry is dropped (Zrušiť), which enables closing the receipt.
                                         Prvok(Of DevExpress.XtraEditors.SimpleButton)(f, "bSimpleButtonPolozkaZrusit").PerformClick()
                                         Application.DoEvents()
+                                        ' A discount on the receipt: Alt+I from the empty search field, the shop's default 20 %, OK.
+                                        f.Activate()
+                                        Application.DoEvents()
+                                        vyhladat.Focus()
+                                        vyhladat.EditValue = Nothing
+                                        Application.DoEvents()
+                                        GetType(Form).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {New Message(), Keys.Alt Or Keys.I})
+                                        Application.DoEvents()
                                         Dim uzatvorit = Prvok(Of DevExpress.XtraEditors.SimpleButton)(f, "bSimpleButtonBlocekUzatvorit")
                                         If Not uzatvorit.Enabled Then Throw New Exception("Uzatvoriť is not enabled")
                                         uzatvorit.PerformClick()
@@ -118,12 +134,14 @@ Public Class ShopPredajTesty
                         End Using
                         End Using
                         End Using
+                        End Using
                     End Sub)
             End Using
             If chyba IsNot Nothing Then Throw New Exception("the sale failed; messages: " & String.Join(" | ", s.Hlasky), chyba)
             Assert.True(otvorene, "the sale window did not open; messages: " & String.Join(" | ", s.Hlasky))
             Assert.True(uhradene, "the payment window did not open; messages: " & String.Join(" | ", s.Hlasky))
             Assert.True(nenajdeny, "the unknown EAN was not reported")
+            Assert.True(zlava, "the discount window did not open")
             Assert.Empty(pravidla)
             Using uow As New UnitOfWorkEcoSun(s.AppData)
                 Dim paragon = New XPQuery(Of tParagon)(uow).SingleOrDefault()
@@ -132,17 +150,21 @@ Public Class ShopPredajTesty
                 Dim polozka = paragon.Polozky.Cast(Of tParagonPol)().Single()
                 Assert.Equal(kartaOid, polozka.SkladKarta.Oid)
                 Assert.Equal(1D, polozka.Vydaj)
-                Assert.Equal(6.15D, paragon.Celkom)
+                ' 6,15 less 20 % is 4,92; cash is taken as 4,90 (5-cent rounding) and the 2 cents are a rounding line.
+                Assert.Equal(20D, paragon.ZlavaIndividualnaPerc)
+                Assert.Equal(4.92D, paragon.Celkom)
                 Dim platba = paragon.Platby.Cast(Of tPlatba)().Single(Function(p) p.Platidlo.DruhPlatidla = eDruhPlatidla.Hotovost)
-                Assert.Equal(6.15D, platba.Ciastka)
+                Assert.Equal(4.9D, platba.Ciastka5c)
+                Assert.Equal(-0.02D, paragon.Platby.Cast(Of tPlatba)().Single(Function(p) p.Platidlo.DruhPlatidla = eDruhPlatidla.CentoveVyrovnanie).Ciastka)
             End Using
         End Using
         ' The emulator's journal: the receipt as it printed it (Printer/<year>/<month>/<day>/<number>_PD.txt).
         Dim doklady = If(Directory.Exists(Path.Combine(emulator, "Printer")), Directory.GetFiles(Path.Combine(emulator, "Printer"), "*_PD.txt", SearchOption.AllDirectories), New String() {})
         Assert.Single(doklady)
         Dim text = File.ReadAllText(doklady(0))
-        Assert.Contains("Minerálka 1,5 l", text)
-        Assert.Contains("6,15", text)
+        Assert.Matches("Minerálka 1,5 l +1,000 ks +4,92", text)
+        Assert.Matches("SPOLU +4,90", text)
+        Assert.Matches("CENTOVÉ VYROVNANIE +-0,02", text)
         Directory.Delete(emulator, True)
     End Sub
 End Class
