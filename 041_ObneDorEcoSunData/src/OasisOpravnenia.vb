@@ -29,6 +29,7 @@ Public Class OasisOpravnenia
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "PristupZavazky", "Záväzky", "Faktúry", ePristup.Povolené)
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "VystavitFakturu", "Vystavovať faktúry", "Faktúry", ePristup.Povolené)
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "PrijatFakturu", "Zapisovať faktúry došlé", "Faktúry", ePristup.Povolené)
+		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "VystavitHDL", "Vystavovať hotovostné dodacie listy", "Faktúry", ePristup.Povolené)
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "VystavitPredfakturu", "Vystavovať predfaktúry", "Predfaktúry", ePristup.Povolené)
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "PrijatPredfakturu", "Zapisovať predfaktúry došlé", "Predfaktúry", ePristup.Povolené)
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "FENREVEL_PristupGridPolozkyFS", "Zoznam položiek faktúr a skladových dokladov", "Doklady", ePristup.Povolené)

@@ -434,7 +434,9 @@ namespace DevExpress.XtraLayout
             layoutPending = true;
             try { BeginInvoke((Action)(() => { layoutPending = false; ApplyLayout(); })); } catch { layoutPending = false; ApplyLayout(); }
         }
-        protected override void OnCreateControl() { base.OnCreateControl(); ApplyLayout(); }
+        // The editors of hidden items and pages are created with the layout control, so their bindings join (EditVE's Shown
+        // reads the invoice number on its first page while its designer selects the second).
+        protected override void OnCreateControl() { base.OnCreateControl(); ApplyLayout(); foreach (var e in Controls.OfType<XtraEditors.BaseEdit>().Where(x => !x.IsHandleCreated && x.DataBindings.Count > 0).ToList()) { var h = e.Handle; } }
         /// <summary>Shows each item's control and caption per visibility, selected tab pages and text settings.</summary>
         public void ApplyLayout()
         {
