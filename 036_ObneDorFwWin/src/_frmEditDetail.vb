@@ -316,7 +316,15 @@ Public Class _frmEditDetail
             If kolekcia IsNot Nothing AndAlso Not kolekcia.Contains(_objekt) Then kolekcia.Add(_objekt)
         End If
         EditObjektCommited = (EDP Is Nothing OrElse EDP.Commit) AndAlso _uow IsNot Nothing
-        If EditObjektCommited Then _uow.CommitChanges()
+        If EditObjektCommited Then
+            ' The save's own commit: the document forms refuse any other commit of their unit of work (CommitPriSave).
+            CommitPriSave = True
+            Try
+                _uow.CommitChanges()
+            Finally
+                CommitPriSave = False
+            End Try
+        End If
         SaveStatus = eSaveStatus.Saved
         RaiseEvent AfterSave()
         ' The grid the form was opened from hears of the stored record (its hooks) and shows it.

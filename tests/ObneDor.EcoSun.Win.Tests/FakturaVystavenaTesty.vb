@@ -10,17 +10,19 @@ Public Class FakturaVystavenaTesty
     ''' With the trade module and its rights on, "FA vystavené" opens GridVEFA; Nový opens EditVE, whose Shown handler
     ''' titles it with the invoice number editor of its first page. The user picks the invoice type: the document is an
     ''' invoice. Its items stay locked while no partner is given (the form's own check, NastavGridPoloziek) and open once
-    ''' the partner is picked. (Entering the item in EditPolVE is still open: see the README.)
+    ''' the partner is picked. Uložiť a zavrieť stores the invoice with its partner (read back from the database). (Entering
+    ''' the item in EditPolVE and the invoice number are still open: see the README.)
     ''' </summary>
     <Fact>
-    Public Sub FakturaVystavena_PolozkyAzPoZadaniPartnera()
+    Public Sub FakturaVystavena_PolozkyAzPoZadaniPartnera_UlozisaSPartnerom()
         Dim otvorene As New List(Of String)
+        Dim pravidla As New List(Of String)
         Dim chyba As Exception = Nothing
         Dim polozkyBezPartnera As Boolean = True, polozkySPartnerom As Boolean = False
         Dim cisloFA As Object = Nothing
         Dim jeFaktura As Boolean = False
         Using s As New EcoSunStart()
-            Using zaciatok = KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
+            Using zaciatok = KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick()), sledovac = ZachytPravidla(pravidla)
                 s.Spusti(
                     Sub(okno)
                         Dim orgOid As Guid, typOid As Guid
@@ -69,11 +71,14 @@ Public Class FakturaVystavenaTesty
                                     Dim lookup As Object = f.Controls.Find("BSearchLookUpEditOrganizacia", True).First()
                                     lookup.EditValueObject = f.EditUnitOfWork.GetObjectByKey(Of tOrganizacia)(orgOid)
                                     polozkySPartnerom = polozky.GridControl.Enabled AndAlso f.EditDokladVE.Organizacia?.Oid = orgOid
+                                    f.BarButtonItemUlozZavri.PerformClick()
                                 Catch ex As Exception
                                     chyba = ex
                                 Finally
-                                    f.SkonciBezZmien = True
-                                    f.Close()
+                                    If Not f.IsDisposed AndAlso f.Visible Then
+                                        f.SkonciBezZmien = True
+                                        f.Close()
+                                    End If
                                 End Try
                             End Sub)
                             Try
@@ -91,6 +96,12 @@ Public Class FakturaVystavenaTesty
             Assert.True(jeFaktura, "the new document is not an invoice")
             Assert.False(polozkyBezPartnera, "the items are open with no partner")
             Assert.True(polozkySPartnerom, "the items stay locked with the partner picked")
+            Using uow As New UnitOfWorkEcoSun(s.AppData)
+                Dim faktura = New XPCollection(Of tDokladVE)(uow).SingleOrDefault()
+                Assert.NotNull(faktura)
+                Assert.True(faktura.FA)
+                Assert.Equal("Stavby Hron s.r.o.", faktura.Organizacia.Nazov)
+            End Using
         End Using
     End Sub
 End Class
