@@ -1,0 +1,107 @@
+Option Strict Off
+
+Imports ObneDor.EcoSun.Data.Fenrevel
+Imports ObneDor.EcoSun.Win.Fenrevel
+
+''' <summary>An issued invoice (issue 23): 002's EditVE opened from "FA vystavené" of the trade module's menu.</summary>
+Public Class FakturaVystavenaTesty
+
+    ''' <summary>
+    ''' With the trade module and its rights on, "FA vystavené" opens GridVEFA; Nový opens EditVE, whose Shown handler
+    ''' titles it with the invoice number editor of its first page. The user picks the invoice type: the document is an
+    ''' invoice. Its items stay locked while no partner is given (the form's own check, NastavGridPoloziek) and open once
+    ''' the partner is picked. Uložiť a zavrieť stores the invoice with its partner (read back from the database). (Entering
+    ''' the item in EditPolVE and the invoice number are still open: see the README.)
+    ''' </summary>
+    <Fact>
+    Public Sub FakturaVystavena_PolozkyAzPoZadaniPartnera_UlozisaSPartnerom()
+        Dim otvorene As New List(Of String)
+        Dim pravidla As New List(Of String)
+        Dim chyba As Exception = Nothing
+        Dim polozkyBezPartnera As Boolean = True, polozkySPartnerom As Boolean = False
+        Dim cisloFA As Object = Nothing
+        Dim jeFaktura As Boolean = False
+        Using s As New EcoSunStart()
+            Using zaciatok = KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick()), sledovac = ZachytPravidla(pravidla)
+                s.Spusti(
+                    Sub(okno)
+                        Dim orgOid As Guid, typOid As Guid
+                        Using uow As New UnitOfWorkEcoSun(s.AppData)
+                            Dim firma As New tOrganizacia(uow) With {.Nazov = "Stavebniny Zvolen s.r.o.", .ICO = "31333532"}
+                            Dim org As New tOrganizacia(uow) With {.Nazov = "Stavby Hron s.r.o.", .ICO = "36000011"}
+                            ' The issued-invoice type (movement 202), as the year's initialisation may have made it.
+                            Dim typ = New XPQuery(Of tDokladTyp)(uow).FirstOrDefault(Function(t) t.TypPohybu.Kod = 202 AndAlso Not t.Neplatny)
+                            If typ Is Nothing Then
+                                Dim pohyb = New XPQuery(Of tTypPohybu)(uow).FirstOrDefault(Function(t) t.Kod = 202)
+                                typ = New tDokladTyp(uow) With {.Kod = "FV", .Nazov = "Faktúra vystavená", .TypPohybu = pohyb}
+                            End If
+                            uow.CommitChanges()
+                            s.AppData.Nastavenia.Global.VlastnaOrganizacia = s.AppData.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
+                            orgOid = org.Oid
+                            typOid = typ.Oid
+                        End Using
+                        ' The trade module with its invoices, and its rights (as FenrevelOknaTesty gives them).
+                        s.AppData.SpolocneAppData.Moduly.Fenrevel = True
+                        s.AppData.Nastavenia.Global.FenrevelModulySklad = True
+                        s.AppData.Nastavenia.Global.FenrevelModulyFaktury = True
+                        OasisOpravnenia.VytvorCiselnikOpravneni(s.AppData)
+                        Using uow As New UnitOfWorkSun(s.AppData)
+                            For Each u As tUzivatelBase In New XPCollection(Of tUzivatelBase)(uow).ToList()
+                                Opravnenie.InicializujOpravneniaSolo(u, uow)
+                            Next
+                            uow.CommitChanges()
+                        End Using
+                        s.AppData.AktualnyUzivatel.NacitajAktualneOpravnenia()
+                        If Not bMDIMain.Okna.ContainsKey("BarOASISVstupyDokladyVydajOdbytFaktury") Then
+                            MostikyWinEcosun.Instance.MostikFenrevel.InitMdiOkna(s.AppWin)
+                        End If
+                        okno.ClickSpustForm(New DevExpress.XtraBars.ItemClickEventArgs(New DevExpress.XtraBars.BarButtonItem() With {.Name = "BarOASISVstupyDokladyVydajOdbytFaktury"}, Nothing))
+                        Dim grid = CrmOknaTesty.Cakaj(Function() Application.OpenForms.OfType(Of GridVEFA)().FirstOrDefault())
+                        Assert.NotNull(grid)
+                        Dim panel = CrmOknaTesty.Vsetky(grid).OfType(Of uPanelGridVe)().First()
+                        Using KedSaOtvori(Of EditVE)(
+                            Sub(f)
+                                otvorene.Add(f.GetType.Name)
+                                Try
+                                    cisloFA = Prvok(Of DevExpress.XtraEditors.BaseEdit)(f, "BTextEditCisloFA").EditValue
+                                    CrmOknaTesty.Zadaj(f, "BLookUpTypDokladu", f.EditUnitOfWork.GetObjectByKey(Of tDokladTyp)(typOid))
+                                    jeFaktura = f.EditDokladVE.FA
+                                    Dim polozky = CrmOknaTesty.Vsetky(f).OfType(Of uPanelGridPol)().First()
+                                    polozkyBezPartnera = polozky.GridControl.Enabled
+                                    Dim lookup As Object = f.Controls.Find("BSearchLookUpEditOrganizacia", True).First()
+                                    lookup.EditValueObject = f.EditUnitOfWork.GetObjectByKey(Of tOrganizacia)(orgOid)
+                                    polozkySPartnerom = polozky.GridControl.Enabled AndAlso f.EditDokladVE.Organizacia?.Oid = orgOid
+                                    f.BarButtonItemUlozZavri.PerformClick()
+                                Catch ex As Exception
+                                    chyba = ex
+                                Finally
+                                    If Not f.IsDisposed AndAlso f.Visible Then
+                                        f.SkonciBezZmien = True
+                                        f.Close()
+                                    End If
+                                End Try
+                            End Sub)
+                            Try
+                                panel.BarButtonItemNovy.PerformClick()
+                            Catch ex As Exception
+                                chyba = ex
+                            End Try
+                            CrmOknaTesty.Cakaj(Function() If(otvorene.Count > 0 AndAlso Not Application.OpenForms.OfType(Of EditVE)().Any(Function(x) x.Visible), "zatvorene", Nothing))
+                        End Using
+                    End Sub)
+            End Using
+            If chyba IsNot Nothing Then Throw New Exception("the invoice form failed", chyba)
+            Assert.Equal({"EditVE"}, otvorene)
+            Assert.NotNull(cisloFA)
+            Assert.True(jeFaktura, "the new document is not an invoice")
+            Assert.False(polozkyBezPartnera, "the items are open with no partner")
+            Assert.True(polozkySPartnerom, "the items stay locked with the partner picked")
+            Using uow As New UnitOfWorkEcoSun(s.AppData)
+                Dim faktura = New XPCollection(Of tDokladVE)(uow).SingleOrDefault()
+                Assert.NotNull(faktura)
+                Assert.True(faktura.FA)
+                Assert.Equal("Stavby Hron s.r.o.", faktura.Organizacia.Nazov)
+            End Using
+        End Using
+    End Sub
+End Class
