@@ -21,5 +21,9 @@ Partial Public Class _frmEditDetail
         Dim b = edit.DataBindings(0)
         AddHandler b.Format, Sub(s, e) If TypeOf e.Value Is XPObjectObneDor Then e.Value = view.Session.GetKeyValue(e.Value)
         AddHandler b.Parse, Sub(s, e) e.Value = If(DataSpolFun.MaHodnotu(e.Value), EditObject.Session.GetObjectByKey(view.ObjectClassInfo, e.Value), Nothing)
+        ' The framework's lookup also holds the record of its key (EditValueObject, which its EditValueChanged loads before
+        ' the form's handlers read it), as for its query lookups.
+        Dim zaklad = TryCast(lLookUpEdit, bLookUpEditBase)
+        If zaklad IsNot Nothing Then zaklad.jeLinq = True : zaklad.EditValueObjectType = view.ObjectClassInfo.ClassType
     End Sub
 End Class

@@ -96,6 +96,7 @@ Public Class _frmEditDetail
             Case Else
                 InitOprava(EDP)
         End Select
+        If _objekt IsNot Nothing Then KolekciaRodica()?.Add(_objekt)
         If _objekt IsNot Nothing AndAlso (_editMod = EditMod.Novy OrElse _editMod = EditMod.Kopia) Then EditObjectCreating()
         _readOnly = (_editMod = EditMod.Prezeranie)
         VytvorTlacidla()
@@ -316,7 +317,16 @@ Public Class _frmEditDetail
             If kolekcia IsNot Nothing AndAlso Not kolekcia.Contains(_objekt) Then kolekcia.Add(_objekt)
         End If
         EditObjektCommited = (EDP Is Nothing OrElse EDP.Commit) AndAlso _uow IsNot Nothing
-        If EditObjektCommited Then _uow.CommitChanges()
+        If EditObjektCommited Then
+            ' The window's own handlers tell this commit by CommitPriSave (002 EditDoklad refuses any other).
+            Dim priSave = CommitPriSave
+            CommitPriSave = True
+            Try
+                _uow.CommitChanges()
+            Finally
+                CommitPriSave = priSave
+            End Try
+        End If
         SaveStatus = eSaveStatus.Saved
         RaiseEvent AfterSave()
         ' The grid the form was opened from hears of the stored record (its hooks) and shows it.

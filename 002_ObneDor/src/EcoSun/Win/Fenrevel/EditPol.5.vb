@@ -388,7 +388,7 @@ Partial Public Class EditPol
 
     End Sub
 
-    Private Sub EditPol_Load(sender As Object, e As EventArgs)
+    Private Sub EditPol_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         If Systemove.IsDesignMode Then Exit Sub
 
