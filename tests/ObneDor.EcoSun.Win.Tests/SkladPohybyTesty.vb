@@ -16,7 +16,6 @@ Public Class SkladPohybyTesty
     <Fact>
     Public Sub PrijemkaAVydajka_ZoSkladovejKarty_StavKarty7()
         Dim kartaOid As Guid
-        Dim chyba As Exception = Nothing
         Dim pravidla As New List(Of String)
         Using s As New EcoSunStart()
             Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
@@ -30,8 +29,8 @@ Public Class SkladPohybyTesty
                             Dim mj As New tMJ(uow) With {.Kod = "ks"}
                             Dim katalog As New tKatalog(uow) With {.Cislo = "SKR-10", .Nazov = "Skrutka M10", .DphSadzba = dph, .MJ = mj}
                             Dim karta As New tKartaSkladova(uow) With {.Sklad = sklad, .Katalog = katalog, .Cislo = "SKR-10", .Nazov = "Skrutka M10"}
-                            typPI = Typ(uow, eTpoh.PI, 150, "PRI", "Príjem interný").Oid
-                            typVI = Typ(uow, eTpoh.VI, 250, "VYD", "Výdaj interný").Oid
+                            typPI = Typ(uow, eTpoh.PI).Oid
+                            typVI = Typ(uow, eTpoh.VI).Oid
                             uow.CommitChanges()
                             ' The own organisation, as the first set-up enters it.
                             s.AppData.Nastavenia.Global.VlastnaOrganizacia = s.AppData.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
@@ -51,8 +50,8 @@ Public Class SkladPohybyTesty
                 karta.Reload()
                 Dim pohyby = New XPQuery(Of tPolFS)(uow).Where(Function(p) p.SkladKarta.Oid = kartaOid).ToList()
                 Assert.Equal(2, pohyby.Count)
-                Assert.Contains(pohyby, Function(p) TypeOf p.DokladFS Is tDokladPI AndAlso p.Prijem = 10D)
-                Assert.Contains(pohyby, Function(p) TypeOf p.DokladFS Is tDokladVI AndAlso p.Vydaj = 3D)
+                Assert.Contains(pohyby, Function(p) p.DokladPI IsNot Nothing AndAlso p.Prijem = 10D)
+                Assert.Contains(pohyby, Function(p) p.DokladVI IsNot Nothing AndAlso p.Vydaj = 3D)
                 Assert.Equal(10D, karta.Prijem)
                 Assert.Equal(3D, karta.Vydaj)
                 Assert.Equal(7D, karta.Stav)
@@ -60,12 +59,9 @@ Public Class SkladPohybyTesty
         End Using
     End Sub
 
-    ''' <summary>The document type of the movement (the code lists of a new database may hold it).</summary>
-    Private Shared Function Typ(uow As UnitOfWorkEcoSun, tpoh As eTpoh, kod As Integer, kodTypu As String, nazov As String) As tDokladTyp
-        Dim t = New XPQuery(Of tDokladTyp)(uow).FirstOrDefault(Function(d) d.TypPohybu.Tpoh = tpoh AndAlso Not d.Neplatny)
-        If t IsNot Nothing Then Return t
-        Dim pohyb = If(New XPQuery(Of tTypPohybu)(uow).FirstOrDefault(Function(p) p.Kod = kod), New tTypPohybu(uow) With {.Kod = kod, .Tpoh = tpoh, .Nazov = nazov})
-        Return New tDokladTyp(uow) With {.Kod = kodTypu, .Nazov = nazov, .TypPohybu = pohyb}
+    ''' <summary>The document type of the movement, as the year's set-up of a new database gives it (150-00, 250-00).</summary>
+    Private Shared Function Typ(uow As UnitOfWorkEcoSun, tpoh As eTpoh) As tDokladTyp
+        Return New XPQuery(Of tDokladTyp)(uow).First(Function(d) d.TypPohybu.Tpoh = tpoh AndAlso Not d.Neplatny)
     End Function
 
     ''' <summary>The trade module with its stock agenda on and its rights given, as FenrevelOknaTesty does.</summary>
@@ -89,7 +85,7 @@ Public Class SkladPohybyTesty
     ''' </summary>
     Private Shared Sub Doklad(okno As frmMDIEcoSunMain, polozka As String, panelMeno As String, typ As Guid, sklad As Guid, karta As Guid, kusy As Decimal, cena As Decimal?)
         okno.ClickSpustForm(New DevExpress.XtraBars.ItemClickEventArgs(New DevExpress.XtraBars.BarButtonItem() With {.Name = polozka}, Nothing))
-        Dim grid = CrmOknaTesty.Cakaj(Function() Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.Controls.Find(panelMeno, True).Any()))
+        Dim grid = CrmOknaTesty.Cakaj(Function() Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) TypeOf f IsNot bMDIMain AndAlso f.Controls.Find(panelMeno, True).Any()))
         Assert.True(grid IsNot Nothing, polozka & " opened no list")
         Dim panel = DirectCast(grid.Controls.Find(panelMeno, True).First(), uPanelGrid)
         Dim chyba As Exception = Nothing
@@ -97,19 +93,16 @@ Public Class SkladPohybyTesty
         Using KedSaOtvori(Of EditDokladInterny)(
             Sub(f)
                 Try
-                    Console.WriteLine("doklad: " & f.GetType.Name)
                     ' The type lookup holds the type itself (its member "Typ!"), the warehouse lookup its key.
                     Dim typy = DirectCast(Prvok(Of DevExpress.XtraEditors.LookUpEditBase)(f, "BLookUpTypDokladu").Properties.DataSource, IEnumerable)
                     CrmOknaTesty.Zadaj(f, "BLookUpTypDokladu", typy.Cast(Of tDokladTyp)().First(Function(t) t.Oid = typ))
                     CrmOknaTesty.Zadaj(f, "BLookUpEditSklad", sklad)
-                    Console.WriteLine("typ/sklad zadane")
                     Dim polozky = CrmOknaTesty.Cakaj(Function() CrmOknaTesty.Vsetky(f).OfType(Of uPanelGridPol)().FirstOrDefault())
                     Assert.True(polozky IsNot Nothing, "the items tab has no list")
                     Dim polozkaHotova As Boolean = False
                     Using KedSaOtvori(Of EditPol)(
                         Sub(p)
                             Try
-                                Console.WriteLine("polozka: " & p.GetType.Name)
                                 ' The item's warehouse (it holds the warehouse itself), then the card of that warehouse (its key).
                                 Dim sklady = DirectCast(Prvok(Of DevExpress.XtraEditors.LookUpEditBase)(p, "BLookUpEditXpcSklad").Properties.DataSource, IEnumerable)
                                 CrmOknaTesty.Zadaj(p, "BLookUpEditXpcSklad", sklady.Cast(Of tSklad)().First(Function(x) x.Oid = sklad))
@@ -118,7 +111,6 @@ Public Class SkladPohybyTesty
                                 If cena.HasValue Then CrmOknaTesty.Zadaj(p, "BCalcEditPC", cena.Value)
                                 p.BarButtonItemUlozZavri.PerformClick()
                             Catch ex As Exception
-                                Console.WriteLine("polozka: " & ex.ToString())
                                 chyba = ex
                                 p.Close()
                             Finally
@@ -129,11 +121,8 @@ Public Class SkladPohybyTesty
                         ' The item form opens beside the document (not modal, as the user's settings have it).
                         CrmOknaTesty.Cakaj(Function() If(polozkaHotova AndAlso Not Application.OpenForms.OfType(Of EditPol)().Any(Function(x) x.Visible), "hotovo", Nothing))
                     End Using
-                    Dim platny = f.EditUnitOfWork.Validacia(eUowValidacia.Completna, {f.EditObject.GetType}, True)
-                    Console.WriteLine("platny " & platny & ": " & String.Join(" | ", f.EditUnitOfWork.ZoznamValidacnychSprav) & " ; okna: " & String.Join(", ", Application.OpenForms.OfType(Of Form)().Select(Function(x) x.GetType.Name & If(x.Visible, "+", "-"))))
                     If chyba Is Nothing Then f.BarButtonItemUlozZavri.PerformClick()
                 Catch ex As Exception
-                    Console.WriteLine("doklad: " & ex.ToString())
                     chyba = ex
                 Finally
                     If f.Visible Then f.Close()
