@@ -96,6 +96,7 @@ Public Class _frmEditDetail
             Case Else
                 InitOprava(EDP)
         End Select
+        If _objekt IsNot Nothing Then KolekciaRodica()?.Add(_objekt)
         If _objekt IsNot Nothing AndAlso (_editMod = EditMod.Novy OrElse _editMod = EditMod.Kopia) Then EditObjectCreating()
         _readOnly = (_editMod = EditMod.Prezeranie)
         VytvorTlacidla()
@@ -317,12 +318,13 @@ Public Class _frmEditDetail
         End If
         EditObjektCommited = (EDP Is Nothing OrElse EDP.Commit) AndAlso _uow IsNot Nothing
         If EditObjektCommited Then
-            ' The save's own commit: the document forms refuse any other commit of their unit of work (CommitPriSave).
+            ' The window's own handlers tell this commit by CommitPriSave (002 EditDoklad refuses any other).
+            Dim priSave = CommitPriSave
             CommitPriSave = True
             Try
                 _uow.CommitChanges()
             Finally
-                CommitPriSave = False
+                CommitPriSave = priSave
             End Try
         End If
         SaveStatus = eSaveStatus.Saved
