@@ -96,7 +96,6 @@ Public Class _frmEditDetail
             Case Else
                 InitOprava(EDP)
         End Select
-        If _objekt IsNot Nothing Then KolekciaRodica()?.Add(_objekt)
         If _objekt IsNot Nothing AndAlso (_editMod = EditMod.Novy OrElse _editMod = EditMod.Kopia) Then EditObjectCreating()
         _readOnly = (_editMod = EditMod.Prezeranie)
         VytvorTlacidla()

@@ -113,7 +113,7 @@ Public Class PrikazyOknaTesty
         Dim lookup As Object = f.Controls.Find("BLookUpEditXpcBankUcet", True).First()
         Dim riadok = f.EditUnitOfWork.GetObjectByKey(Of tBankovyUcet)(ucet)
         lookup.EditValueObject = riadok
-        CrmOknaTesty.Zadaj(f, "BLookUpEditXpcBankUcet", riadok)
+        CrmOknaTesty.Zadaj(f, "BLookUpEditXpcBankUcet", riadok.Oid)
     End Sub
 
     Private Shared Function Vsetky(c As Control) As IEnumerable(Of Control)
