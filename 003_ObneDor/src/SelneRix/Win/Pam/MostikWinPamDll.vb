@@ -970,6 +970,12 @@ Namespace EcoSun.Win.Pam
             If tlacakform.AktualneParametre.oTlacakTree.Index = 2110 Then
               Dim tlac As New TlacakVykazySP(tlacakform.pTlacakParametreSelneRix, tlacakform.AktualneParametre.oTlacakTree, lAplikaciaWin) With {.parentTlacakParam = tlacakform, .Uow = tlacakform.VlastnyUow, .oMemoryParametreRpt = New MemoryParametreRptSelneRix(lAplikaciaWin)}
               tlac.oTlacakTree.Index = lTlacakObjektSelneRix.oTlacakParametreSelneRix.Panel.defVolbaTlacak
+              ' s21c: the report's row as the print window holds it (a built-in row's ParentIndex is its own index, which
+              ' TlacakVykazySP's branches read) and its parameters set up as the window does when the row is picked (the
+              ' insurer of the Slovak state, the batch character): without them Tlac chose no branch.
+              tlac.oTlacakTree.ParentIndex = tlac.oTlacakTree.Index
+              tlac.InicializujGroup()
+              tlac.PoShowGroup()
 
               tlac.oMemoryParametreRpt.otPrametreRPT.VypnutHlavicku = False
               Dim pom_TypTlace As eTypTlace = eTypTlace.VynutenyNajnix
