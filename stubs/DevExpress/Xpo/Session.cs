@@ -574,7 +574,14 @@ namespace DevExpress.Xpo
             else { if (pb != null) pb.isDeleted = true; toSave.Remove(theObject); toDelete.Add(theObject); }
             if (!InTransaction && !(this is UnitOfWork)) FlushChanges();
         }
-        public void Delete(ICollection objects) { foreach (var o in objects.Cast<object>().ToList()) Delete(o); }
+        // Deleted through its collection, an object leaves it, as XPO drops deleted objects from a collection (036 frmDialogList
+        // empties its list so; the list's count and grid then show no rows of before).
+        public void Delete(ICollection objects)
+        {
+            var list = objects.Cast<object>().ToList();
+            foreach (var o in list) Delete(o);
+            if (objects is XPBaseCollection c && !c.SelectDeleted) foreach (var o in list) c.RemoveInternal(o);
+        }
         /// <summary>Removes for good the rows marked deleted (GCRecord set) of every class met so far.</summary>
         public PurgeResult PurgeDeletedObjects()
         {
