@@ -6,9 +6,9 @@ Partial Public Class _frmEditDetail
     End Sub
 
     ''' <summary>
-    ''' The first hook of the form's Load, before PoInitEditObject: a form readies what its panels need from the
-    ''' parameters here (014 EditUlohaN builds its scheduler from EDP.PomocnyObjekt; EditUloha, 020 and 035 forms
-    ''' override it too). The base has nothing to ready.
+    ''' The last step of New(EDP), before the form's own constructor goes on: a form readies what it needs from the
+    ''' parameters here (014 EditUlohaN takes its scheduler from EDP.PomocnyObjekt, and its constructor then reads the
+    ''' calendar mode; EditUloha, 020 and 035 forms override it too). The base has nothing to ready.
     ''' </summary>
     Public Overridable Sub InitPred()
     End Sub

@@ -98,6 +98,8 @@ Public Class _frmEditDetail
         End Select
         If _objekt IsNot Nothing AndAlso (_editMod = EditMod.Novy OrElse _editMod = EditMod.Kopia) Then EditObjectCreating()
         _readOnly = (_editMod = EditMod.Prezeranie)
+        ' The forms that override InitPred read what it sets right after MyBase.New(EDP) (EditUlohaN's calendar mode).
+        InitPred()
         VytvorTlacidla()
     End Sub
 
@@ -269,7 +271,6 @@ Public Class _frmEditDetail
     End Function
 
     Private Sub _frmEditDetail_Load(sender As Object, e As EventArgs) Handles Me.Load
-        InitPred()
         PoInitEditObject()
         NastavOpravneniaOpravaNovy()
         If _editMod = EditMod.Prezeranie Then _readOnly = True

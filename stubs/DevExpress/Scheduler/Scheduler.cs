@@ -1,6 +1,6 @@
 // Stand-in for DevExpress.XtraScheduler (the suite's scheduler, not served by any registry): SchedulerStorage keeps
-// appointments and resources (its own lists, or the records of a bound DataSource through the mappings), raises the
-// inserted/changed/deleted events; SchedulerControl is a Windows Forms Control that shows the appointments of its
+// appointments and resources (its own lists, or the records of a bound DataSource through the mappings, read anew when
+// the bound list resets), raises the inserted/changed/deleted events; SchedulerControl is a Windows Forms Control that shows the appointments of its
 // visible interval in a ListView and keeps its views' settings, selection and services.
 using System;
 using System.Collections;
@@ -71,7 +71,14 @@ namespace DevExpress.XtraScheduler
         public object ParentId { get; set; }
         public bool Visible { get; set; } = true;
     }
-    public partial class ResourceEmpty { public static readonly Resource Resource = new Resource(null, "(Any)"); public static object Id => null; }
+    /// <summary>No resource: its Id is an object of its own, never Nothing (callers ask an appointment's ResourceId for its type).</summary>
+    public partial class ResourceEmpty
+    {
+        sealed class EmptyResourceId { public override string ToString() => "(Any)"; }
+        static readonly object id = new EmptyResourceId();
+        public static readonly Resource Resource = new Resource(id, "(Any)");
+        public static object Id => id;
+    }
 
     public partial class Appointment : PersistentObject
     {
@@ -130,7 +137,20 @@ namespace DevExpress.XtraScheduler
         MappingInfo mappings;
         protected virtual MappingInfo CreateMappings() => new MappingInfo();
         public MappingInfo Mappings => mappings ?? (mappings = CreateMappings());
-        public object DataSource { get => dataSource; set { dataSource = value; Load(); } }
+        public object DataSource
+        {
+            get => dataSource;
+            set
+            {
+                if (dataSource is IBindingList old) old.ListChanged -= OnListChanged;
+                dataSource = value;
+                if (value is IBindingList bl) bl.ListChanged += OnListChanged;
+                Load();
+            }
+        }
+        bool loading;
+        /// <summary>The bound list was reset (reloaded, read with new criteria): the objects are read anew from its records.</summary>
+        void OnListChanged(object sender, ListChangedEventArgs e) { if (e.ListChangedType == ListChangedType.Reset && !loading) Load(); }
         /// <summary>The objects the storage holds (after filtering nothing out).</summary>
         public List<T> Items => objects;
         public int Count => objects.Count;
@@ -204,7 +224,9 @@ namespace DevExpress.XtraScheduler
             if (dataSource == null) return;
             objects.Clear();
             IEnumerable rows = dataSource is System.Data.DataTable t ? t.DefaultView : dataSource is IListSource ls ? ls.GetList() : dataSource as IEnumerable;
-            if (rows != null) foreach (var r in rows) { var o = FromRecord(r); if (o != null) { objects.Add(o); Attach(o); } }
+            loading = true;
+            try { if (rows != null) foreach (var r in rows) { var o = FromRecord(r); if (o != null) { objects.Add(o); Attach(o); } } }
+            finally { loading = false; }
             Loaded?.Invoke(objects);
         }
     }
@@ -226,7 +248,7 @@ namespace DevExpress.XtraScheduler
             Set(r, Mappings.Label, a.LabelKey); Set(r, Mappings.Status, a.StatusKey); Set(r, Mappings.Type, (int)a.Type);
             Set(r, Mappings.RecurrenceInfo, a.RecurrenceInfo?.ToXml());
             Set(r, Mappings.ReminderInfo, ReminderCollectionXmlPersistenceHelper.CreateSaveInstance(a).ToXml());
-            if (a.ResourceId != null) Set(r, Mappings.ResourceId, a.ResourceId);
+            if (a.ResourceId != null && a.ResourceId != ResourceEmpty.Id) Set(r, Mappings.ResourceId, a.ResourceId);
             foreach (var m in CustomFieldMappings) Set(r, m.Member, a.CustomFields[m.Name]);
         }
         protected override Appointment FromRecord(object r)
@@ -245,7 +267,7 @@ namespace DevExpress.XtraScheduler
                 AllDay = Get(r, Mappings.AllDay) is bool b && b,
                 LabelKey = Get(r, Mappings.Label),
                 StatusKey = Get(r, Mappings.Status),
-                ResourceId = Get(r, Mappings.ResourceId),
+                ResourceId = Get(r, Mappings.ResourceId) ?? ResourceEmpty.Id,
             };
             if (a.End < a.Start) a.End = a.Start;
             var ri = Convert.ToString(Get(r, Mappings.RecurrenceInfo));
