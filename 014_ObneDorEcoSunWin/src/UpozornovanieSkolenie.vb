@@ -111,6 +111,8 @@ Public Class UpozornovanieSkolenie
         If pocetOdoslanych > 0 Then
             For Each skolenie As tSkolenieNove In CType(kolekciaPlanovanychSkoleni, IEnumerable)
                 skolenie.StavNotifikacie = eStavNotifikacieSkolenie.BolaOdoslana
+                ' StavNotifikacie is a plain property that tells no session of its change: saved for the commit below.
+                skolenie.Save()
             Next
             ' One commit covers all trainings in the run.
             UOW.CommitChanges()
