@@ -15,7 +15,8 @@ Public Class ProSkoleniaTesty
     ''' so for the administrator's log-in): its first run mails the addresses, through the user's SMTP server, the
     ''' trainings due within the 7 days - the new one with its trainer and date, not the later one - and marks the
     ''' mailed training as notified. Before that an OOPP card is issued to an employee (PridelOopp); it is stored with
-    ''' the day it is due again, the card's interval later.
+    ''' the day it is due again, the card's interval later, and with its reminder set the timers' UpozornovanieOOPP mails
+    ''' it (due within 7 days) to its addresses and marks it.
     ''' </summary>
     <Fact>
     Public Sub Skolenie_UpozornenieOdisleMailom_KartaOoppPridelenaZamestnancovi()
@@ -24,6 +25,8 @@ Public Class ProSkoleniaTesty
             Dim pravidla As New List(Of String)
             Dim chyba As Exception = Nothing
             Dim kDatumu = Date.Today.AddDays(5)
+            ' The card is issued a year ago and 3 days: it is due again in 3 days.
+            Dim pridelene = Date.Today.AddMonths(-12).AddDays(3)
             Using zaciatok = KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick()), sledovac = ZachytPravidla(pravidla)
                 s.Spusti(
                     Sub(okno)
@@ -34,9 +37,10 @@ Public Class ProSkoleniaTesty
                             Dim t As New tTypSkolenie(uow) With {.Nazov = "BOZP"}
                             Dim d As New tDruhSkolenie(uow) With {.Nazov = "Opakované školenie BOZP", .Platnost = 12, .TypSkolenia = t}
                             Dim neskor As New tSkolenieNove(uow) With {.Nazov = "Školenie vodičov", .Termin = Date.Today.AddDays(55), .KDatumu = Date.Today.AddDays(60)}
-                            ' The company with its employee and the protective equipment's card (a new pair every 12 months).
+                            ' The company with its employee (in a fixed-term employment) and the protective equipment's card (a new
+                            ' pair every 12 months).
                             Dim firma As New tOrganizacia(uow) With {.Nazov = "Vlastná firma s.r.o.", .ICO = "31333532"}
-                            Dim robotnik As New tOsoba(uow) With {.Meno = "Peter", .Priezvisko = "Robotník", .Organizacia = firma, .DatumNastupu = New Date(2020, 1, 1)}
+                            Dim robotnik As New tOsoba(uow) With {.Meno = "Peter", .Priezvisko = "Robotník", .Organizacia = firma, .DatumNastupu = New Date(2020, 1, 1), .DatumVystupu = Date.Today.AddYears(1)}
                             Dim karta As New tOoppKarta(uow) With {.Nazov = "Pracovná obuv S3", .Interval = 12}
                             uow.CommitChanges()
                             skolitel = osoba.Oid : typ = t.Oid : druh = d.Oid : pracovnik = robotnik.Oid : obuv = karta.Oid
@@ -70,7 +74,7 @@ Public Class ProSkoleniaTesty
                             Cakaj(Function() If(otvorene.Count > 0 AndAlso Not Application.OpenForms.OfType(Of EditSkolenieNove)().Any(Function(x) x.Visible), "zatvorene", Nothing))
                         End Using
                         If chyba IsNot Nothing Then Return
-                        chyba = PridelOopp(okno, otvorene, pracovnik, obuv)
+                        chyba = PridelOopp(okno, otvorene, pracovnik, obuv, pridelene)
                         If chyba IsNot Nothing Then Return
 
                         ' The reminder's settings (global) and the user's mail settings (the common ones).
@@ -78,6 +82,9 @@ Public Class ProSkoleniaTesty
                         g.OdosielatUpozorneniaSkolenie = True
                         g.DniPredNarokomSkolenie = 7
                         g.EMailAdresySkolenie = "bozp@firma.sk"
+                        g.OdosielatUpozorneniaOOPP = True
+                        g.DniPredNarokomOOPP = 7
+                        g.EMailAdresyOOPP = "sklad@firma.sk"
                         Dim u = s.AppData.Nastavenia.Uzivatel
                         u.SpolocneMailNastavenie = True
                         u.MailySmtpServerSys = "127.0.0.1"
@@ -88,25 +95,37 @@ Public Class ProSkoleniaTesty
                         u.MailySmtpOdosielatelAdresaSys = "bozp@firma.sk"
                         ' Saved as the settings window saves them (the timers' threads read them from the database).
                         s.AppData.Nastavenia.Ulozit(s.AppData)
-                        ' The main window starts its timers (SpustiTimers; the tests start it with none): the reminder runs
-                        ' for the administrator's log-in, the first run at once.
+                        ' As the main window starts (the tests start it with no timers): the mail settings are read, then
+                        ' its timers start (StartTimers, EcoSunTimers.StartAll); the reminders run for the administrator's
+                        ' log-in, each first run at once.
                         s.AppData.SpolocneAppData.NoTimers = False
-                        s.AppWin.ManageTimersEcoSun.StartAll()
-                        Dim log = Path.Combine(s.AppData.Cesty.LogDir, "SkolenieUpozornovanie.log")
-                        Cakaj(Function() If(File.Exists(log), log, Nothing))
+                        MailyEcoSun.Start(s.AppData)
+                        okno.StartTimers()
+                        ' Until both reminders have marked what they mailed.
+                        Cakaj(Function()
+                                  Using uow As New UnitOfWorkEcoSun(s.AppData)
+                                      Dim hotove = New XPCollection(Of tSkolenieNove)(uow).Where(Function(x) x.StavNotifikacie = eStavNotifikacieSkolenie.BolaOdoslana).Count() +
+                                                   New XPCollection(Of tOoppPracovnyProstriedok)(uow).Where(Function(x) x.StavNotifikacie = eStavNotifikacieOOPP.BolaOdoslana).Count()
+                                      Return If(hotove >= 2, "odoslane", Nothing)
+                                  End Using
+                              End Function)
                         s.AppWin.ManageTimersEcoSun.SuspendAll()
                     End Sub)
             End Using
             If chyba IsNot Nothing Then Throw New Exception("Filling the edit form failed", chyba)
             Assert.Empty(pravidla)
             Assert.Equal({"EditSkolenieNove", "EditOoppPracovnyProstriedok"}, otvorene)
-            Dim sprava = Assert.Single(smtp.Messages)
-            Assert.Equal("bozp@firma.sk", sprava.Recipients.Single())
-            Dim text = Telo(sprava.Data)
+            Assert.Equal(2, smtp.Messages.Count)
+            Dim text = Telo(smtp.Messages.Single(Function(m) m.Recipients.SequenceEqual({"bozp@firma.sk"})).Data)
             Assert.Contains("Opakované školenie BOZP 2026", text)
             Assert.Contains("Ján Bezpečný", text)
             Assert.Contains(CStr(kDatumu), text)
             Assert.DoesNotContain("Školenie vodičov", text)
+            ' The OOPP reminder: the employee's card due within its 7 days.
+            Dim textOopp = Telo(smtp.Messages.Single(Function(m) m.Recipients.SequenceEqual({"sklad@firma.sk"})).Data)
+            Assert.Contains("Robotník", textOopp)
+            Assert.Contains("Pracovná obuv S3", textOopp)
+            Assert.Contains(CStr(pridelene.AddMonths(12)), textOopp)
             Using uow As New UnitOfWorkEcoSun(s.AppData)
                 Dim skolenia = New XPCollection(Of tSkolenieNove)(uow).ToDictionary(Function(x) x.Nazov)
                 Dim nove = skolenia("Opakované školenie BOZP 2026")
@@ -120,8 +139,9 @@ Public Class ProSkoleniaTesty
                 Assert.Equal("Robotník", oopp.Osoba.Priezvisko)
                 Assert.Equal("Pracovná obuv S3", oopp.OoppKarta.Nazov)
                 Assert.Equal(2D, oopp.PocetOopp)
-                Assert.Equal(New Date(2026, 3, 2), oopp.DatumPridelenia.Date)
-                Assert.Equal(New Date(2027, 3, 2), oopp.DatumNaroku.Date)
+                Assert.Equal(pridelene, oopp.DatumPridelenia.Date)
+                Assert.Equal(pridelene.AddMonths(12), oopp.DatumNaroku.Date)
+                Assert.Equal(eStavNotifikacieOOPP.BolaOdoslana, oopp.StavNotifikacie)
             End Using
         End Using
     End Sub
@@ -131,7 +151,7 @@ Public Class ProSkoleniaTesty
     ''' EditOoppPracovnyProstriedok, where the user picks the employee and the OOPP card, enters the day it was issued
     ''' and the count, and saves.
     ''' </summary>
-    Private Shared Function PridelOopp(okno As frmMDIEcoSunMain, otvorene As List(Of String), pracovnik As Guid, karta As Guid) As Exception
+    Private Shared Function PridelOopp(okno As frmMDIEcoSunMain, otvorene As List(Of String), pracovnik As Guid, karta As Guid, datum As Date) As Exception
         Dim chyba As Exception = Nothing
         okno.ClickSpustForm(New DevExpress.XtraBars.ItemClickEventArgs(New DevExpress.XtraBars.BarButtonItem With {.Name = "BarProAgendyOopp"}, Nothing))
         Dim grid As GridPracovnyProstriedok = Cakaj(Function() Application.OpenForms.OfType(Of GridPracovnyProstriedok)().FirstOrDefault())
@@ -143,7 +163,7 @@ Public Class ProSkoleniaTesty
                     otvorene.Add(f.GetType.Name)
                     CrmOknaTesty.Zadaj(f, "BLookUpEditXnoPracovnik", pracovnik)
                     CrmOknaTesty.Zadaj(f, "BLookUpEditOOPP", karta)
-                    CrmOknaTesty.Zadaj(f, "BDateEditDatumPridelenia", New Date(2026, 3, 2))
+                    CrmOknaTesty.Zadaj(f, "BDateEditDatumPridelenia", datum)
                     CrmOknaTesty.Zadaj(f, "BSpinEditPocet", 2D)
                     f.BarButtonItemUlozZavri.PerformClick()
                 Catch ex As Exception
