@@ -115,6 +115,8 @@ namespace DevExpress.Xpo
             get
             {
                 Load();
+                // An object deleted in the session leaves its collections (as XPO drops it), unless they select deleted ones.
+                if (!SelectDeleted) items.RemoveAll(o => o is PersistentBase pb && pb.IsDeleted);
                 if (PodpisZoradenia != zoradenePodla) ZoradVPamati();
                 if (ReferenceEquals(filter, null)) return items;
                 var ev = new ObjectEvaluator(Session);
