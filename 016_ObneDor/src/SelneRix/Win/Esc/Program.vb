@@ -188,15 +188,13 @@ Module Program
                     ' compared with the exact fiscal-year start date.
                     If rocnyRezim Then
                         If pociatokTyzdna.Year < zaciatokRoka Then
-                            ' An earlier week ends this whole batch, not just this cell. Pending
-                            ' changes are committed first so they are not lost.
-                            If importovane > 0 Then Uow.CommitChanges()
-                            Exit Sub
+                            ' An earlier week is skipped, not the whole batch: week 1 often starts
+                            ' in the previous December and comes first in the batch.
+                            Continue For
                         End If
                     Else
                         If pociatokTyzdna < zaciatokRokuData Then
-                            If importovane > 0 Then Uow.CommitChanges()
-                            Exit Sub
+                            Continue For
                         End If
                     End If
 
