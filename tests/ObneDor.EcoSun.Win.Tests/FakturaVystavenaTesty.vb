@@ -1,4 +1,4 @@
-Option Strict Off
+﻿Option Strict Off
 
 Imports ObneDor.EcoSun.Data.Fenrevel
 Imports ObneDor.EcoSun.Win.Fenrevel
@@ -10,8 +10,9 @@ Public Class FakturaVystavenaTesty
     ''' With the trade module and its rights on, "FA vystavené" opens GridVEFA; Nový opens EditVE, whose Shown handler
     ''' titles it with the invoice number editor of its first page. The user picks the invoice type: the document is an
     ''' invoice. Its items stay locked while no partner is given (the form's own check, NastavGridPoloziek) and open once
-    ''' the partner is picked. Uložiť a zavrieť stores the invoice with its partner (read back from the database). (Entering
-    ''' the item in EditPolVE and the invoice number are still open: see the README.)
+    ''' the partner is picked. On the items tab Nový opens EditPolVE: the warehouse and the stock card are picked, 2 pieces
+    ''' at 10.00 are saved (the name and price the form fills from the card are still open: see the README). Uložiť a zavrieť stores the invoice with its partner and
+    ''' its line (read back from the database) and its totals: base 20.00, VAT 23 % 4.60, 24.60 with VAT.
     ''' </summary>
     <Fact>
     Public Sub FakturaVystavena_PolozkyAzPoZadaniPartnera_UlozisaSPartnerom()
@@ -21,6 +22,7 @@ Public Class FakturaVystavenaTesty
         Dim polozkyBezPartnera As Boolean = True, polozkySPartnerom As Boolean = False
         Dim cisloFA As Object = Nothing
         Dim jeFaktura As Boolean = False
+        Dim skladOid, kartaOid As Guid
         Using s As New EcoSunStart()
             Using zaciatok = KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick()), sledovac = ZachytPravidla(pravidla)
                 s.Spusti(
@@ -35,7 +37,14 @@ Public Class FakturaVystavenaTesty
                                 Dim pohyb = New XPQuery(Of tTypPohybu)(uow).FirstOrDefault(Function(t) t.Kod = 202)
                                 typ = New tDokladTyp(uow) With {.Kod = "FV", .Nazov = "Faktúra vystavená", .TypPohybu = pohyb}
                             End If
+                            ' The stock card sold: its catalogue item with the 23 % VAT rate, the unit and the selling price.
+                            Dim sklad As New tSklad(uow) With {.Cislo = "1", .Nazov = "Hlavný sklad"}
+                            Dim dph As New tDphSadzba(uow) With {.Percento = 23D, .TypDph = eDphTyp.Základná, .Uroven = eDphUroven.Prvá, .PlatnostOd = New Date(2000, 1, 1), .PlatnostDo = New Date(2099, 12, 31)}
+                            Dim katalog As New tKatalog(uow) With {.Cislo = "CEM-25", .Nazov = "Cement 25 kg", .DphSadzba = dph, .MJ = New tMJ(uow) With {.Kod = "ks"}, .CenaBezDph1 = 10D, .CenaDph1 = 12.3D}
+                            Dim karta As New tKartaSkladova(uow) With {.Sklad = sklad, .Katalog = katalog, .Cislo = "CEM-25", .Nazov = "Cement 25 kg"}
                             uow.CommitChanges()
+                            skladOid = sklad.Oid
+                            kartaOid = karta.Oid
                             s.AppData.Nastavenia.Global.VlastnaOrganizacia = s.AppData.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
                             orgOid = org.Oid
                             typOid = typ.Oid
@@ -71,6 +80,27 @@ Public Class FakturaVystavenaTesty
                                     Dim lookup As Object = f.Controls.Find("BSearchLookUpEditOrganizacia", True).First()
                                     lookup.EditValueObject = f.EditUnitOfWork.GetObjectByKey(Of tOrganizacia)(orgOid)
                                     polozkySPartnerom = polozky.GridControl.Enabled AndAlso f.EditDokladVE.Organizacia?.Oid = orgOid
+                                    Dim polozkaHotova As Boolean = False
+                                    Using KedSaOtvori(Of EditPolVE)(
+                                        Sub(p)
+                                            Try
+                                                Dim sklady = DirectCast(Prvok(Of DevExpress.XtraEditors.LookUpEditBase)(p, "BLookUpEditXpcSklad").Properties.DataSource, IEnumerable)
+                                                CrmOknaTesty.Zadaj(p, "BLookUpEditXpcSklad", sklady.Cast(Of tSklad)().First(Function(x) x.Oid = skladOid))
+                                                CrmOknaTesty.Zadaj(p, "BSearchLookUpEditKarta", kartaOid)
+                                                CrmOknaTesty.Zadaj(p, "BCalcEditKusy", 2D)
+                                                CrmOknaTesty.Zadaj(p, "BCalcEditCena", 10D)
+                                                p.BarButtonItemUlozZavri.PerformClick()
+                                            Catch ex As Exception
+                                                chyba = ex
+                                                p.Close()
+                                            Finally
+                                                polozkaHotova = True
+                                            End Try
+                                        End Sub)
+                                        polozky.BarButtonItemNovy.PerformClick()
+                                        CrmOknaTesty.Cakaj(Function() If(polozkaHotova AndAlso Not Application.OpenForms.OfType(Of EditPolVE)().Any(Function(x) x.Visible), "hotovo", Nothing))
+                                    End Using
+                                    If chyba IsNot Nothing Then Return
                                     f.BarButtonItemUlozZavri.PerformClick()
                                 Catch ex As Exception
                                     chyba = ex
@@ -101,6 +131,11 @@ Public Class FakturaVystavenaTesty
                 Assert.NotNull(faktura)
                 Assert.True(faktura.FA)
                 Assert.Equal("Stavby Hron s.r.o.", faktura.Organizacia.Nazov)
+                Dim riadok = New XPQuery(Of tPolFS)(uow).Single(Function(p) p.DokladVE.Oid = faktura.Oid)
+                Assert.Equal(kartaOid, riadok.SkladKarta.Oid)
+                Assert.Equal(2D, riadok.Vydaj)
+                Assert.Equal(20D, riadok.SpoluBezDPH)
+                Assert.Equal({20D, 4.6D, 24.6D}, {faktura.ZakladZakladna, faktura.DphZakladna, faktura.CelkomZakladna})
             End Using
         End Using
     End Sub

@@ -347,6 +347,8 @@ namespace DevExpress.Data.Filtering
             if (string.Equals(name, "ToUpper", StringComparison.OrdinalIgnoreCase)) name = "Upper";
             if (string.Equals(name, "ToLower", StringComparison.OrdinalIgnoreCase)) name = "Lower";
             if (string.Equals(name, "Length", StringComparison.OrdinalIgnoreCase)) name = "Len";
+            // Custom('Name', ...) names the registered function in its first operand, as FunctionOperator(Custom, ...) holds it.
+            if (string.Equals(name, "Custom", StringComparison.OrdinalIgnoreCase)) return new FunctionOperator(FunctionOperatorType.Custom, args);
             FunctionOperatorType ft;
             if (Enum.TryParse(name, true, out ft) && ft != FunctionOperatorType.Custom && ft != FunctionOperatorType.None && ft != FunctionOperatorType.CustomNonDeterministic)
                 return new FunctionOperator(ft, args);

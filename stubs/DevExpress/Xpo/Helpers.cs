@@ -333,6 +333,8 @@ namespace DevExpress.Xpo.Helpers
                 case FunctionOperatorType.IsOutlookIntervalTomorrow: return a[0] != null && D(0).Date == today.AddDays(1);
                 case FunctionOperatorType.Abs: return Math.Abs(System.Convert.ToDecimal(a[0], CultureInfo.InvariantCulture));
                 case FunctionOperatorType.Round: return Math.Round(System.Convert.ToDecimal(a[0], CultureInfo.InvariantCulture), a.Length > 1 ? System.Convert.ToInt32(a[1]) : 0);
+                // A function registered by its name (CriteriaOperator.RegisterCustomFunction) is evaluated by its own Evaluate.
+                case FunctionOperatorType.Custom: { var cf = CriteriaOperator.GetCustomFunction(S(0)); if (cf != null) return cf.Evaluate(a.Skip(1).ToArray()); break; }
             }
             throw new NotSupportedException("Function " + f.OperatorType + " cannot be evaluated in memory");
         }

@@ -142,6 +142,9 @@ Namespace EcoSun.Win.Fenrevel
             Me.BLayoutControlItemColnySadzobnik = New Fw.Win.bLayoutControlItem()
             Me.lblMnozstvoDalsieMJ = New Fw.Win.bLabel()
             Me.layMnozstvoDalsieMJ = New Fw.Win.bLayoutControlItem()
+            ' The layout control's own lines of the first part (as EditPolPI's designer has them): its root group lays out the editors.
+            Me.BLayoutControl1.Name = "BLayoutControl1"
+            Me.BLayoutControl1.Root = Me.LayoutControlGroup1
             InitializeComponentPart2()
             InitializeComponentPart3()
             InitializeComponentPart4()
