@@ -1,4 +1,4 @@
-﻿Option Strict Off
+Option Strict Off
 
 Imports ObneDor.EcoSun.Data.Fenrevel
 Imports ObneDor.EcoSun.Win.Fenrevel

@@ -31,6 +31,9 @@ Partial Public Class EditPol
 
     Public Overrides Sub EditObjectCreating()
 		ActiveControl = pbButtonEditVyhladat
+        ' A new line belongs to its document as the form makes it (as EditDeleniePol's hook gives its record its owner):
+        ' the window's set-up (InitPolControls, the items grid's PredEditFormShow) reads the document through the line.
+        If EditPolozka IsNot Nothing AndAlso EditPolozka.DokladFenrevel Is Nothing AndAlso ParentDoklad IsNot Nothing Then EditPolozka.SetDokladFenrevel(ParentDoklad)
         MyBase.EditObjectCreating()
     End Sub
 
