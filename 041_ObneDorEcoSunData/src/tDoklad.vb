@@ -69,7 +69,7 @@ Partial Public MustInherit Class tDoklad
     Public Const STR_Uct As String = "Účtovanie"
     Public Const STR_Intrastat As String = "Intrastat"
 
-    <NonPersistent()> Public AktualizovatSklad As Boolean
+    <NonPersistent()> Public AktualizovatSklad As Boolean = True
     <NonPersistent()> Public ValidaciaPredEditPol As Boolean
     <NonPersistent()> Public DokladZApiZlavy As Boolean
 

@@ -41,7 +41,7 @@ Partial Public MustInherit Class tDokladFS
     ''' <remarks> Odpoutane z iDokladFS pri dennik -> dokl </remarks>
     Public NoveKartaSarzaStav As List(Of tKartaStavSarza)
 
-    Private ZamknuteStavKarty As List(Of tKarta)
+    Private ZamknuteStavKarty As New List(Of tKarta)
     Private ZoznamKatalogOidNaPrepocet As New List(Of Guid)
     Private ZoznamKatalogOidNaPrepocetVyrobneCisla As New List(Of Guid)
 

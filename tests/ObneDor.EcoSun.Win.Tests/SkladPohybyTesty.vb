@@ -4,14 +4,14 @@ Imports ObneDor.EcoSun.Win.Fenrevel
 
 ''' <summary>
 ''' Stock receipts and issues (002 GridPI/EditPI with EditPolPI, GridVI/EditVI with EditPolVI), reached through 002's
-''' window bridge from the trade module's menu as a user enters them (the stock card's update is still open: README).
+''' window bridge from the trade module's menu as a user enters them.
 ''' </summary>
 Public Class SkladPohybyTesty
 
     ''' <summary>
     ''' "Interný príjem": Nový, the document type and the warehouse, on the items tab Nový: the card picked in the card
     ''' lookup, 10 pieces at 2.50; item and document saved. "Interný výdaj" the same with 3 pieces. The two lines are the
-    ''' card's movements in the database, each with its document.
+    ''' card's movements in the database, each with its document, and the card holds 7 pieces.
     ''' </summary>
     <Fact>
     Public Sub PrijemkaAVydajka_ZoSkladovejKarty_UlozisaSPolozkami()
@@ -50,6 +50,7 @@ Public Class SkladPohybyTesty
                 Assert.Equal(2, pohyby.Count)
                 Assert.Contains(pohyby, Function(p) p.DokladPI IsNot Nothing AndAlso p.Prijem = 10D)
                 Assert.Contains(pohyby, Function(p) p.DokladVI IsNot Nothing AndAlso p.Vydaj = 3D)
+                Assert.Equal(7D, uow.GetObjectByKey(Of tKartaSkladova)(kartaOid).Stav)
             End Using
         End Using
     End Sub

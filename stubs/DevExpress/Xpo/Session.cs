@@ -171,7 +171,7 @@ namespace DevExpress.Xpo
         readonly List<object> toSave = new List<object>();
         readonly List<object> toDelete = new List<object>();
         internal int loadingDepth;
-        bool inTransaction, committing;
+        bool inTransaction, committing, preparingSave;
         bool commitAgain; // a commit asked for from OnSaved of the flush under way (the asset card's depreciation plan)
         IDisposable[] disposeOnDisconnect;
         IDataLayer dataLayer; IObjectLayer objectLayer;
@@ -251,7 +251,7 @@ namespace DevExpress.Xpo
         }
         internal void OnObjectChanged(PersistentBase obj)
         {
-            if ((InTransaction || this is UnitOfWork) && !obj.IsDeleted && !toSave.Contains(obj) && !committing) toSave.Add(obj);
+            if ((InTransaction || this is UnitOfWork) && !obj.IsDeleted && !toSave.Contains(obj) && (!committing || preparingSave)) toSave.Add(obj);
             ObjectChanged?.Invoke(this, new ObjectChangeEventArgs(this, obj, ObjectChangeReason.PropertyChanged, null, null, null));
         }
         internal void OnReferenceChanged(PersistentBase obj, XPMemberInfo member, object oldOwner, object newOwner)
@@ -640,8 +640,9 @@ namespace DevExpress.Xpo
             var saved = new List<object>(); var deleted = new List<object>();
             try
             {
-                // OnSaving may touch further objects: repeat until no new object turns up
+                // OnSaving may touch further objects: repeat until no new object turns up (an object it changes joins the flush)
                 var prepared = new HashSet<object>();
+                preparingSave = true;
                 while (true)
                 {
                     var next = toSave.Where(o => !prepared.Contains(o)).ToList();
@@ -654,6 +655,7 @@ namespace DevExpress.Xpo
                         OnObjectSaving(new ObjectManipulationEventArgs(this, o));
                     }
                 }
+                preparingSave = false;
                 var statements = new List<ModificationStatement>();
                 var identities = new List<Tuple<object, InsertStatement>>();
                 var ordered = OrderForSave(toSave.ToList());
@@ -759,6 +761,7 @@ namespace DevExpress.Xpo
             }
             catch (Exception e)
             {
+                preparingSave = false;
                 foreach (var o in toSave) if (o is PersistentBase pb) pb.isSaving = false;
                 var a = new SessionOperationFailEventArgs(e); FailedFlushChanges?.Invoke(this, a);
                 if (!a.Handled) throw;
