@@ -37,10 +37,10 @@ Public Class ProSkoleniaTesty
                             Dim t As New tTypSkolenie(uow) With {.Nazov = "BOZP"}
                             Dim d As New tDruhSkolenie(uow) With {.Nazov = "Opakované školenie BOZP", .Platnost = 12, .TypSkolenia = t}
                             Dim neskor As New tSkolenieNove(uow) With {.Nazov = "Školenie vodičov", .Termin = Date.Today.AddDays(55), .KDatumu = Date.Today.AddDays(60)}
-                            ' The company with its employee (in a fixed-term employment) and the protective equipment's card (a new
-                            ' pair every 12 months).
+                            ' The company with its employee (an open-ended employment: no end date, an active employee) and the
+                            ' protective equipment's card (a new pair every 12 months).
                             Dim firma As New tOrganizacia(uow) With {.Nazov = "Vlastná firma s.r.o.", .ICO = "31333532"}
-                            Dim robotnik As New tOsoba(uow) With {.Meno = "Peter", .Priezvisko = "Robotník", .Organizacia = firma, .DatumNastupu = New Date(2020, 1, 1), .DatumVystupu = Date.Today.AddYears(1)}
+                            Dim robotnik As New tOsoba(uow) With {.Meno = "Peter", .Priezvisko = "Robotník", .Organizacia = firma, .DatumNastupu = New Date(2020, 1, 1)}
                             Dim karta As New tOoppKarta(uow) With {.Nazov = "Pracovná obuv S3", .Interval = 12}
                             uow.CommitChanges()
                             skolitel = osoba.Oid : typ = t.Oid : druh = d.Oid : pracovnik = robotnik.Oid : obuv = karta.Oid
@@ -137,6 +137,7 @@ Public Class ProSkoleniaTesty
                 ' The card issued: to the employee, on the day entered, due again 12 months later.
                 Dim oopp = New XPCollection(Of tOoppPracovnyProstriedok)(uow).Single()
                 Assert.Equal("Robotník", oopp.Osoba.Priezvisko)
+                Assert.Equal(enumAktivnyZamestnanec.Aktívny, oopp.Osoba.ZamestanecAktivnyPP)
                 Assert.Equal("Pracovná obuv S3", oopp.OoppKarta.Nazov)
                 Assert.Equal(2D, oopp.PocetOopp)
                 Assert.Equal(pridelene, oopp.DatumPridelenia.Date)

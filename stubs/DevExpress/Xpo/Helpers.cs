@@ -218,6 +218,8 @@ namespace DevExpress.Xpo.Helpers
             if (a is string sa) return string.Compare(sa, (string)b, StringComparison.Ordinal);
             return Comparer.Default.Compare(a, b);
         }
+        /// <summary>Null, or a DateTime.MinValue (an empty date member, which XPO stores as NULL), as IsNull sees it.</summary>
+        static bool IsNullValue(object v) => v == null || v is DateTime d && d == DateTime.MinValue;
         static bool IsNum(object v) => v is int || v is long || v is short || v is byte || v is decimal || v is double || v is float || v is uint || v is ulong || v is ushort || v is sbyte || v is bool;
         object Evaluate(object obj, CriteriaOperator op, object parentObj)
         {
@@ -262,7 +264,7 @@ namespace DevExpress.Xpo.Helpers
                         switch (u.OperatorType)
                         {
                             case UnaryOperatorType.Not: return !ToBool(v);
-                            case UnaryOperatorType.IsNull: return v == null;
+                            case UnaryOperatorType.IsNull: return IsNullValue(v);
                             case UnaryOperatorType.Minus: return v == null ? null : (object)(-System.Convert.ToDecimal(v, CultureInfo.InvariantCulture));
                             default: return v;
                         }
@@ -301,7 +303,7 @@ namespace DevExpress.Xpo.Helpers
             switch (f.OperatorType)
             {
                 case FunctionOperatorType.Iif: for (int i = 0; i + 1 < a.Length; i += 2) if (ToBool(a[i])) return a[i + 1]; return a.Length % 2 == 1 ? a[a.Length - 1] : null;
-                case FunctionOperatorType.IsNull: return a.Length == 1 ? (object)(a[0] == null) : a[0] ?? a[1];
+                case FunctionOperatorType.IsNull: return a.Length == 1 ? (object)IsNullValue(a[0]) : IsNullValue(a[0]) ? a[1] : a[0];
                 case FunctionOperatorType.IsNullOrEmpty: return string.IsNullOrEmpty(S(0));
                 case FunctionOperatorType.Trim: return S(0)?.Trim();
                 case FunctionOperatorType.Len: return S(0)?.Length;
