@@ -23,7 +23,7 @@ Public Class tBiPrehlad
     Private _tabulka As String
     Private _roky As String
     Private _uzivateliaPristup As String
-    <NonPersistent> Public ExcelSubor As String
+    <NonPersistent> Public Property ExcelSubor As String
     Private _csvSubor As String
     Private _csvPripojenieFTP As tPripojenieFTP
     Private _xmlSubor As String

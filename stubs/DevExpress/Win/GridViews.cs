@@ -680,7 +680,9 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool ValidateEditor() => true;
         // filtering, finding, sorting
         string activeFilterString = "";
-        public string ActiveFilterString { get => activeFilterString; set { activeFilterString = value ?? ""; if (GridControl != null) OnDataChanged(); ColumnFilterChanged?.Invoke(this, EventArgs.Empty); } }
+        // s21e: the same filter set again changes nothing and raises no ColumnFilterChanged, as in the suite (014 EditBiPrehlad
+        // keeps its filter editor and preview grid in step through each other's change events).
+        public string ActiveFilterString { get => activeFilterString; set { if ((value ?? "") == activeFilterString) return; activeFilterString = value ?? ""; if (GridControl != null) OnDataChanged(); ColumnFilterChanged?.Invoke(this, EventArgs.Empty); } }
         public CriteriaOperator ActiveFilterCriteria { get => string.IsNullOrEmpty(activeFilterString) ? null : CriteriaOperator.Parse(activeFilterString); set { ActiveFilterString = ReferenceEquals(value, null) ? "" : value.ToString(); } }
         public bool ActiveFilterEnabled { get; set; } = true;
         public ViewFilter ActiveFilter => new ViewFilter(this);

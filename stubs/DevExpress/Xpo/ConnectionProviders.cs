@@ -595,6 +595,8 @@ namespace DevExpress.Xpo.DB
                 case FunctionOperatorType.AddYears: return "datetime(" + A(0) + ", (" + A(1) + ") || ' years')";
                 case FunctionOperatorType.DateDiffDay: return "cast(julianday(date(" + A(1) + ")) - julianday(date(" + A(0) + ")) as integer)";
                 case FunctionOperatorType.DateDiffMinute: return "cast((julianday(" + A(1) + ") - julianday(" + A(0) + ")) * 1440 as integer)";
+                // s21e: seconds between two moments (014 BI overviews: the columns of the tasks' overview).
+                case FunctionOperatorType.DateDiffSecond: return "(cast(strftime('%s'," + A(1) + ") as integer) - cast(strftime('%s'," + A(0) + ") as integer))";
                 case FunctionOperatorType.ToStr: return "cast(" + A(0) + " as text)";
             }
             return base.FormatFunction(operatorType, operands);

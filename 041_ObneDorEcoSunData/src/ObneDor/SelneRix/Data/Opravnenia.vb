@@ -17,6 +17,8 @@ Public Class Opravnenia
         Dim luow = New UnitOfWorkSelneRix(lAplikaciaData)
 
         VytvorCiselnikOpravneniAgenda(luow)
+        ' The BI module's right the main window asks for before it offers the BI overviews (InitMdiOknaBI).
+        Opravnenie.VytvorTypOpravnenia(luow, eAplikaciaTyp.BI, "PristupAgendaBI", "Prístup do agendy BI", "BI", ePristup.Povolené)
         ' Removal runs after registration in the same unit of work, so the delete call comes last.
         ' If a code listed in VymazNepouzivaneOpravnenia were also added to
         ' VytvorCiselnikOpravneniAgenda, every run would create it and then delete it again.
