@@ -115,7 +115,8 @@ namespace DevExpress.XtraTab
         public XtraTabPage SelectedTabPage
         {
             get => SelectedTab as XtraTabPage;
-            set { if (value != null && base.TabPages.Contains(value)) SelectedTab = value; }
+            // Set to null, no page is taken as selected: the next page set raises SelectedPageChanged even if it was shown (003's TlacakForm selects null, then its panel's page, to load the new panel).
+            set { if (value == null) { lastSelected = null; return; } if (base.TabPages.Contains(value)) { SelectedTab = value; ShowSelected(); FireIfChanged(); } }
         }
         public int SelectedTabPageIndex { get => SelectedTabPage == null ? -1 : TabPages.IndexOf(SelectedTabPage); set { var p = TabPages[value]; if (p != null) SelectedTabPage = p; } }
         internal void SyncPages()
@@ -134,11 +135,14 @@ namespace DevExpress.XtraTab
                     base.TabPages.Insert(i, want[i]);
                 }
                 if (sel != null && base.TabPages.Contains(sel)) SelectedTab = sel;
+                ShowSelected();
             }
             finally { syncing = false; }
             FireIfChanged();
         }
         internal void PageVisibilityChanged(XtraTabPage p) => SyncPages();
+        // Mono's TabControl leaves a page hidden that was taken out and put back at the selected index (PageVisible): the selected page is shown (through Control.Visible: TabPage's own Visible setter does nothing), as the control shows it.
+        void ShowSelected() { Control c = SelectedTab; if (c != null && !c.Visible) c.Visible = true; }
         protected override void OnSelecting(TabControlCancelEventArgs e)
         {
             base.OnSelecting(e);

@@ -33,7 +33,7 @@ Partial Public Class TlacakPrevodnyPrikaz
         lHlavickaPrikazu = New tPrikazHlavicka(Uow) With {
            .CelkovaCiastka = CType(BCalcEditMzdy.EditValue, Decimal),
            .DatumGener = Microsoft.VisualBasic.Now,
-           .eOdkialZapis = eTypOdkialHbZapis.IzTlac
+           .eOdkialZapis = eTypOdkialHbZapis.Pam
         }
 
         lHlavickaPrikazu.DatumSplatnosti = CType(BDateEditDatumUhrady.EditValue, Date)
