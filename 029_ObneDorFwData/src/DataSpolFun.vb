@@ -1050,8 +1050,8 @@ Public Class DataSpolFun
                     Exit While
                 End If
 
-                If (xx = 0 AndAlso Not ftypeinfo.HasAttribute(GetType(VisibleForReport)) AndAlso {"tTlacak"}.Contains(typObjektu?.Name?.Substring(0, "tTlacak".Length))) OrElse
-                                {"tGrid"}.Contains(typObjektu?.Name?.Substring(0, "tGrid".Length)) Then
+                If (xx = 0 AndAlso Not ftypeinfo.HasAttribute(GetType(VisibleForReport)) AndAlso If(typObjektu?.Name?.StartsWith("tTlacak"), False)) OrElse
+                                If(typObjektu?.Name?.StartsWith("tGrid"), False) Then
                     Exit While
                 End If
                 typObjektu = typObjektu?.BaseType
