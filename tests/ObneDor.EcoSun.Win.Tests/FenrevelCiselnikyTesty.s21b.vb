@@ -10,11 +10,13 @@ Public Class FenrevelCiselnikyTesty
     ''' The code lists of MenuOasis ("Číselníky", with its discounts and deliveries, the VAT lists of "DPH" and the
     ''' accounting lists of "Účtovanie"), as 002's bridge registers them (InitMdiOkna) with their agendas on.
     ''' Left out: "Vlastná organizácia" opens the own company's quick choice, not a list; "Pripojenie FTP" is registered
-    ''' by no bridge; "Požiadavky na prepravu" belong to one customer's set-up (LorreRex).
+    ''' by no bridge; "Požiadavky na prepravu" belong to one customer's set-up (LorreRex). Not yet in the loop:
+    ''' "Tovarovo-odberateľské zľavy" (BarOASISCiselnikyTovarOdberaZlavy), whose record is chosen, not typed: an
+    ''' organisation or customer group, a goods group, a category and the discount, all through lookups.
     ''' </summary>
     Private Shared ReadOnly Polozky As String() = {
         "BarOASISCiselnikyTypyDokladov", "BarOASISCisZaklTypyDokladov", "BarOASISCiselnikyCiselneRadyDokladov",
-        "BarButtonItemDoprava", "BarOASISCiselnikyTovarOdberaZlavy", "BarOASISCiselnikyObratoveZlavy",
+        "BarButtonItemDoprava", "BarOASISCiselnikyObratoveZlavy",
         "BarOASISCiselnikyMnozstevneZlavy", "BarOASISCiselnikMaterialoveSkupiny", "BarOASISCiselnikyMerneJednotky",
         "BarButtonItemSkladovePozicie", "BarOASISSkupinaParamer", "BarOASISCiselnikyObaloveMaterialy",
         "BarButtonItemSadzbyDSN", "BarOASISHS", "BarOASISCiselnikyColnySadzobnik", "BarOASISCiselnikyKurzovyListok",
@@ -28,7 +30,8 @@ Public Class FenrevelCiselnikyTesty
     ''' </summary>
     Private Shared ReadOnly DalsieHodnoty As New Dictionary(Of String, Object()) From {
         {"BarOASISCiselnikyCiselneRadyDokladov", {"MinCislo", 1, "MaxCislo", 99999}},
-        {"BarOASISCiselnikyTypyDokladov", {"TypPohybu", GetType(tTypPohybu)}}}
+        {"BarOASISCiselnikyTypyDokladov", {"TypPohybu", GetType(tTypPohybu)}},
+        {"BarOASISCiselnikyRozvozy", {"Vozidlo", GetType(tMotoroveVozidlo), "DatumRozvoz", Date.Today}}}
 
     ''' <summary>The properties that carry a code list record's key or name.</summary>
     Private Shared ReadOnly KlucoveVlastnosti As String() = {"Kod", "Skupina", "Skratka", "Cislo", "Polozka", "Oznacenie", "Nazov", "Popis", "Meno"}
@@ -69,7 +72,7 @@ Public Class FenrevelCiselnikyTesty
                             vysledky(polozka) = vysledok
                             Console.WriteLine("CISELNIK " & polozka & ": " & vysledok)
                             For Each f In Application.OpenForms.OfType(Of Form)().Where(Function(x) x IsNot okno AndAlso x.Visible AndAlso TypeOf x IsNot frmMDIEcoSunMain).ToList()
-                                If TypeOf f Is _frmEditDetail Then DirectCast(f, _frmEditDetail).Ukoncovanie = eUkoncovanie.NoSaveAndClose
+                                If TypeOf f Is _frmEditDetail Then DirectCast(f, _frmEditDetail).SkonciBezZmien = True
                                 f.Close()
                             Next
                             Application.DoEvents()
@@ -92,6 +95,11 @@ Public Class FenrevelCiselnikyTesty
             Dim firma As New tOrganizacia(uow) With {.Nazov = "Stavebniny Zvolen s.r.o.", .ICO = "31333532"}
             uow.CommitChanges()
             s.AppData.Nastavenia.Global.VlastnaOrganizacia = s.AppData.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
+        End Using
+        ' A vehicle, which a delivery run is given.
+        Using uow As New UnitOfWorkEcoSun(s.AppData)
+            Dim auto As New tMotoroveVozidlo(uow)
+            uow.CommitChanges()
         End Using
         s.AppData.SpolocneAppData.Moduly.Fenrevel = True
         With s.AppData.Nastavenia.Global
@@ -225,7 +233,7 @@ Public Class FenrevelCiselnikyTesty
                     If Not videne.ContainsKey(f) Then videne(f) = Date.Now
                     If Date.Now - videne(f) < TimeSpan.FromSeconds(10) Then Continue For
                     Console.WriteLine("CISELNIK modal window closed: " & f.GetType.Name & " " & f.Text)
-                    If TypeOf f Is _frmEditDetail Then DirectCast(f, _frmEditDetail).Ukoncovanie = eUkoncovanie.NoSaveAndClose
+                    If TypeOf f Is _frmEditDetail Then DirectCast(f, _frmEditDetail).SkonciBezZmien = True
                     f.Close()
                 Next
             End Sub
