@@ -64,15 +64,15 @@ Partial Public Class EditPredkontaciaOasis
     ''' Each enum value maps to at most one collection. Reading a key that was never added throws
     ''' KeyNotFoundException, and adding a key that is already present throws ArgumentException.
     ''' </summary>
-    Private ZoznamCollUctov As Dictionary(Of EditPredkontaciaOasis.eEditTypCollUctov, XPCollectionSun)
+    Private ZoznamCollUctov As New Dictionary(Of EditPredkontaciaOasis.eEditTypCollUctov, XPCollectionSun)
     ''' <summary>
     ''' This follows the same one-collection-per-key rule as ZoznamCollUctov.
     ''' </summary>
-    Private ZoznamCollHS As Dictionary(Of EditPredkontaciaOasis.eEditTypCollHS, XPCollectionSun)
+    Private ZoznamCollHS As New Dictionary(Of EditPredkontaciaOasis.eEditTypCollHS, XPCollectionSun)
     ''' <summary>
     ''' This follows the same one-collection-per-key rule as ZoznamCollUctov.
     ''' </summary>
-    Private ZoznamCollMain As Dictionary(Of EditPredkontaciaOasis.eTypCollection, XPCollectionSun)
+    Private ZoznamCollMain As New Dictionary(Of EditPredkontaciaOasis.eTypCollection, XPCollectionSun)
 
     Private POmocnyUow As UnitOfWorkEcoSun
 
