@@ -12,7 +12,8 @@ Public Class FenrevelCiselnikyTesty
     ''' Left out: "Vlastná organizácia" opens the own company's quick choice, not a list; "Pripojenie FTP" is registered
     ''' by no bridge; "Požiadavky na prepravu" belong to one customer's set-up (LorreRex). Not yet in the loop:
     ''' "Tovarovo-odberateľské zľavy" (BarOASISCiselnikyTovarOdberaZlavy), whose record is chosen, not typed: an
-    ''' organisation or customer group, a goods group, a category and the discount, all through lookups.
+    ''' organisation or customer group, a goods group, a category and the discount, all through lookups; "Napojenie
+    ''' na webové obchody" (BarOASISCiselnikyWebObchod), a shop connection asking for its kind, warehouse and folder.
     ''' </summary>
     Private Shared ReadOnly Polozky As String() = {
         "BarOASISCiselnikyTypyDokladov", "BarOASISCisZaklTypyDokladov", "BarOASISCiselnikyCiselneRadyDokladov",
@@ -20,7 +21,7 @@ Public Class FenrevelCiselnikyTesty
         "BarOASISCiselnikyMnozstevneZlavy", "BarOASISCiselnikMaterialoveSkupiny", "BarOASISCiselnikyMerneJednotky",
         "BarButtonItemSkladovePozicie", "BarOASISSkupinaParamer", "BarOASISCiselnikyObaloveMaterialy",
         "BarButtonItemSadzbyDSN", "BarOASISHS", "BarOASISCiselnikyColnySadzobnik", "BarOASISCiselnikyKurzovyListok",
-        "BarOASISCiselnikyRozvozy", "BarOASISCiselnikyLinky", "BarOASISCiselnikyWebObchod", "BarOASISCiselnikySablonaMail",
+        "BarOASISCiselnikyRozvozy", "BarOASISCiselnikyLinky", "BarOASISCiselnikySablonaMail",
         "BarOASISCiselnikySadzbaDPH", "BarOASISCiselnikyPlnenieDPH", "BarOASISCiselnikyPredkontacie",
         "BarOASISCiselnikyDruhyDokladov", "BarOASISCiselnikyOrganizacie", "BarOasisEvidenciaZakazky"}
 
@@ -31,10 +32,12 @@ Public Class FenrevelCiselnikyTesty
     Private Shared ReadOnly DalsieHodnoty As New Dictionary(Of String, Object()) From {
         {"BarOASISCiselnikyCiselneRadyDokladov", {"MinCislo", 1, "MaxCislo", 99999}},
         {"BarOASISCiselnikyTypyDokladov", {"TypPohybu", GetType(tTypPohybu)}},
-        {"BarOASISCiselnikyRozvozy", {"Vozidlo", GetType(tMotoroveVozidlo), "DatumRozvoz", Date.Today}}}
+        {"BarOASISCiselnikyRozvozy", {"Vozidlo", GetType(tMotoroveVozidlo), "DatumRozvoz", Date.Today}},
+        {"BarOASISCiselnikySadzbaDPH", {"TypDph", eDphTyp.Základná, "Percento", 7D}},
+        {"BarOASISCiselnikySablonaMail", {"CestaNazovSuboru", "Faktura.html"}}}
 
     ''' <summary>The properties that carry a code list record's key or name.</summary>
-    Private Shared ReadOnly KlucoveVlastnosti As String() = {"Kod", "Skupina", "Skratka", "Cislo", "Polozka", "Oznacenie", "Nazov", "Popis", "Meno"}
+    Private Shared ReadOnly KlucoveVlastnosti As String() = {"Kod", "Skupina", "Druh", "Skratka", "Cislo", "Polozka", "Oznacenie", "Nazov", "Popis", "Meno"}
 
     ''' <summary>
     ''' The user switches the main window to the trade module (its module item "Fenrevel") and opens each code list
@@ -199,7 +202,8 @@ Public Class FenrevelCiselnikyTesty
             If i >= 0 AndAlso i Mod 2 = 0 Then
                 Dim zadane = dalsie(i + 1)
                 If TypeOf zadane Is Type Then zadane = New XPCollection(f.EditObject.Session, DirectCast(zadane, Type)).Cast(Of Object)().First()
-                editor.EditValue = zadane
+                ' The editor's bound property (the template lookup binds its file name, EditValueString).
+                CallByName(editor, b.PropertyName, CallType.Let, zadane)
                 b.WriteValue()
                 editor.DoValidate()
                 vyplnene.Add(meno)
