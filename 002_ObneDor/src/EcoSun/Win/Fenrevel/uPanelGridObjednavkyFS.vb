@@ -141,11 +141,11 @@ Public Class uPanelGridObjednavkyFS
         If CType(Me.ParentDokladFS, tDokladFenrevelShop).TpohVydaj Then
             'Vydaj 
             lTyp = GetType(tDokladOVPFD)
-            lTpoh = eTpoh.OV_PFD
+            lTpoh = eTpoh.OD_PFV
         Else
             'Prijem
             lTyp = GetType(tDokladODPFV)
-            lTpoh = eTpoh.OD_PFV
+            lTpoh = eTpoh.OV_PFD
         End If
 
         ' The state is captured before the dialog so that only rows changed by this selection are
@@ -594,7 +594,7 @@ Public Class uPanelGridObjednavkyFS
             ' mapped to False, because True takes all items anyway.
             If (Not .PovolitZaporNaSklade Or .ObjDoOkamzitehoStavu) AndAlso .PriVybaveniObjVyraditPolSNulovymMnozstvom Then
                 For Each objektObj In vybrobj.Select(Function(v) v.Key)
-                    If CType(objektObj, tDokladFenrevelShop).Tpoh = eTpoh.OV_PFD Then
+                    If CType(objektObj, tDokladFenrevelShop).Tpoh = eTpoh.OD_PFV Then
                         'Vyhodenie priznaku polozku, kde mozne dodat je 0
                         For Each polObj In CType(objektObj, tDokladOPF).Polozky.Cast(Of tPolOPF).Where(Function(p) p.MozneDodat = 0)
                             polObj.VyberTemp = False
