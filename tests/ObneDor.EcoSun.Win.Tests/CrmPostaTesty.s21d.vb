@@ -1,15 +1,16 @@
 Option Strict Off
 
 ''' <summary>
-''' 014's CRM letters (issue 20): the post's list (GridPosta) opened in the running main window from
-''' MenuCRM as CrmOknaTesty opens its windows; a class of its own, as each start of the program runs in its own process.
+''' 014's CRM letters (issue 20): the post's list (GridPosta) opened in the running main window from MenuCRM as
+''' CrmOknaTesty opens its windows; a class of its own, as each start of the program runs in its own process.
 ''' </summary>
 Public Class CrmPostaTesty
 
     ''' <summary>
-    ''' With the CRM's letters module on, CRM -> Pošta opens GridPosta (all letters, the item the CRM menu offers); Nový opens EditPosta, where the user enters the letter's
-    ''' date and subject and presses Uložiť a zavrieť. The letter is found again in the list, and the database holds it
-    ''' as an incoming letter (the type a new record takes from the list's view, Prijatá for all letters) of that date.
+    ''' With the CRM's letters module on, CRM -> Pošta opens GridPosta (all letters, the item the CRM menu offers); Nový
+    ''' opens EditPosta, where the user enters the letter's date and subject and presses Uložiť a zavrieť. The letter is
+    ''' found again in the list, and the database holds it as an incoming letter (the type a new record takes from the
+    ''' list's view, Prijatá for all letters) of that date.
     ''' </summary>
     <Fact>
     Public Sub PrijataPosta_NovyList_NajdeSaVZoznameAVDatabaze()
