@@ -56,6 +56,7 @@ Public Class OasisOpravnenia
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "FENREVEL_VyraditZaraditDokladyPINaSklad", "Vyradiť a zaradiť interné príjmy na sklad", "Funkcie")
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "FENREVEL_VymazSkenovanychUkolovychListkov", "Výmaz skenovaných úkolových lístkov", "Funkcie")
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "FENREVEL_AktualizaciaRoka", "Aktualizácia roka", "Funkcie")
+		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "FENREVEL_PRIKAZUHR", "Príkazy na úhradu miezd v zozname príkazov HB", "Funkcie")
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "FENREVEL_OpravaDLFA", "Oprava DL a FA", "Doklady")
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "FENREVEL_TypVE", "Zmena typu dokladu výdaja", "Doklady")
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "FENREVEL_ZmenaSplatnostiNaFakturachVystavenych", "Zmena splatnosti na faktúrach vystavených", "Doklady")

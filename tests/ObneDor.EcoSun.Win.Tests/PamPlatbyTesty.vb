@@ -13,7 +13,8 @@ Public Class PamPlatbyTesty
     ''' (Výpočet miezd: 1,040.04 to account); in Výstupy a tlače the user picks "Prevodné príkazy miezd" (print tree 9001,
     ''' TlacakPrevodnyPrikaz), which offers the wages to accounts still unpaid, picks the company's account and clicks
     ''' the order button: a payroll payment order from the company's account with one line of his net pay to his IBAN
-    ''' is stored (the order Homebanking > Príkazy HB lists).
+    ''' is stored, and Homebanking > Príkazy HB lists it (the trade module's right FENREVEL_PRIKAZUHR, given to the
+    ''' administrators, lets GridPrikazyNaUhradu show payroll orders).
     ''' </summary>
     <Fact>
     Public Sub PrevodnyPrikazMiezd_VytvoriPrikazNaCistuMzdu()
@@ -21,6 +22,7 @@ Public Class PamPlatbyTesty
             Dim rok, mesiac As Integer
             Dim tlacak As String = Nothing
             Dim mzdy As Object = Nothing
+            Dim riadky As Integer = -1
             Using zaciatok = KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
                 s.Spusti(
                     Sub(okno)
@@ -47,6 +49,8 @@ Public Class PamPlatbyTesty
                             pomer.Parametre.BankovyUcet = New tBankovyUcet(uow) With {.BankUstav = slsp, .IBAN = "SK6609000000005012345678", .NazovBankovehoUctu = "Ján Novák"}
                             uow.CommitChanges()
                         End Using
+                        ' The trade module's rights catalogue: its right FENREVEL_PRIKAZUHR lets Príkazy HB list payroll orders.
+                        OasisOpravnenia.VytvorCiselnikOpravneni(s.AppData)
                         Dim menu = ZapniPam(s, okno)
                         Dim polozky = menu.BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem)()
                         polozky.First(Function(i) i.Name = "BarButtonItemVypocetMiezd").PerformClick()
@@ -69,6 +73,11 @@ Public Class PamPlatbyTesty
                             End Sub)
                             polozky.First(Function(i) i.Name = "BarPamVystupy").PerformClick()
                         End Using
+                        ' Homebanking > Príkazy HB: the payroll order is listed (the right FENREVEL_PRIKAZUHR lets the list show payroll orders).
+                        Dim grid = Otvor(menu, "BarPamPrikazyHB", "GridPrikazyNaUhradu")
+                        Dim panel = Vsetky(grid).OfType(Of uPanelGridPrikazyNaUhradu)().First()
+                        riadky = panel.GridView.RowCount
+                        grid.Close()
                     End Sub)
             End Using
             Assert.Equal("TlacakPrevodnyPrikaz", tlacak)
@@ -88,6 +97,7 @@ Public Class PamPlatbyTesty
                 Assert.Equal("SK6609000000005012345678", polozka.BankovyUcetKam.IBAN)
                 Assert.Equal(vypocet.PracPomer.Oid, polozka.OidPracPomeru)
             End Using
+            Assert.Equal(1, riadky)
         End Using
     End Sub
 
