@@ -95,6 +95,8 @@ Public Class GridVyberObjadnavok
                 zdrojvsetok = New XPServerCollectionSourceSun(uow2, GetType(tDokladOVPFD), Criteria, False)
                 UPanelGridVE.InitAsParent(zdrojvsetok, GetType(EditOVPFD), AplikaciaWin, False, False)
         End Select
+        ' The form is not in Vyber mode, so "Vybrať označené" is shown and enabled here, as FormVyberZaznamov does.
+        UPanelGridVE.ZobrazVyber1Button()
 
         If Not textNadpisu.IsEmpty Then Text = Text & " (" & textNadpisu & ")"
 
