@@ -789,8 +789,6 @@ namespace DevExpress.Xpo
             var cur = m.GetValue(o); if (o is PersistentBase pbs) pendingStored.Add(Tuple.Create(pbs, m, cur));
             if (rt != null) v = cur == null ? null : (object)new PendingKey(this, cur);
             else v = m.Converter != null ? m.Converter.ConvertToStorageType(cur) : cur;
-            // as in XPO, a DateTime member's DateTime.MinValue (an empty date) is stored as NULL; NULL reads back as MinValue
-            if (v is DateTime d && d == DateTime.MinValue && m.MemberType == typeof(DateTime)) v = null;
             st.Operands.Add(col); st.Parameters.Add(new ParameterValue { Value = v });
         }
         sealed class PendingKey { public readonly Session S; public readonly object Obj; public PendingKey(Session s, object o) { S = s; Obj = o; } }
