@@ -5,7 +5,8 @@ Imports System.Net.Sockets
 ''' <summary>
 ''' A MariaDB or PostgreSQL server (Debian's packages) started by a test on 127.0.0.1 and a free port,
 ''' with its data in a temporary folder, and stopped afterwards. Root may log in without a password
-''' (MariaDB: root over TCP; PostgreSQL: trust for user postgres).
+''' (MariaDB: root over TCP; PostgreSQL: trust for user postgres). MariaDB keeps its temporary tables in its own folder:
+''' servers set up side by side in one temporary folder name them alike and remove each other's.
 ''' </summary>
 Public Class ServerDatabazy
     Implements IDisposable
@@ -29,8 +30,8 @@ Public Class ServerDatabazy
             Spusti(PgPrikaz("initdb"), $"-D ""{Adresar}"" -A trust -U postgres", True)
             Proces = Spusti(PgPrikaz("postgres"), $"-D ""{Adresar}"" -p {Port} -k ""{Adresar}"" -c listen_addresses=127.0.0.1", False)
         Else
-            Spusti("mariadb-install-db", $"--no-defaults --datadir=""{Adresar}"" --auth-root-authentication-method=normal --skip-test-db" & If(JeRoot, " --user=root", ""), True)
-            Proces = Spusti(If(File.Exists("/usr/sbin/mariadbd"), "/usr/sbin/mariadbd", "mariadbd"), $"--no-defaults --datadir=""{Adresar}"" --port={Port} --bind-address=127.0.0.1 --socket=""{Path.Combine(Adresar, "m.sock")}"" --skip-log-bin --innodb-strict-mode=0 --character-set-server=utf8mb4" & If(JeRoot, " --user=root", ""), False)
+            Spusti("mariadb-install-db", $"--no-defaults --datadir=""{Adresar}"" --auth-root-authentication-method=normal --skip-test-db --tmpdir=""{Adresar}""" & If(JeRoot, " --user=root", ""), True)
+            Proces = Spusti(If(File.Exists("/usr/sbin/mariadbd"), "/usr/sbin/mariadbd", "mariadbd"), $"--no-defaults --datadir=""{Adresar}"" --port={Port} --tmpdir=""{Adresar}"" --bind-address=127.0.0.1 --socket=""{Path.Combine(Adresar, "m.sock")}"" --skip-log-bin --innodb-strict-mode=0 --character-set-server=utf8mb4" & If(JeRoot, " --user=root", ""), False)
         End If
         CakajNaPort()
     End Sub
