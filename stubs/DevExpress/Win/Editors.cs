@@ -160,8 +160,13 @@ namespace DevExpress.XtraEditors
             // still wrote the editor's new value into its old data source; as in .NET a removed binding hears no more.
             var h = EditValueChanged;
             if (h == null) return;
-            foreach (EventHandler d in h.GetInvocationList())
-                if (!(d.Target is Binding b) || DataBindings.Cast<Binding>().Contains(b)) d(this, EventArgs.Empty);
+            var bolo = meniSamo; meniSamo = true;
+            try
+            {
+                foreach (EventHandler d in h.GetInvocationList())
+                    if (!(d.Target is Binding b) || DataBindings.Cast<Binding>().Contains(b)) d(this, EventArgs.Empty);
+            }
+            finally { meniSamo = bolo; }
         }
         bool loaded;
         protected override void OnCreateControl() { base.OnCreateControl(); if (!loaded) { loaded = true; OnLoaded(); } }

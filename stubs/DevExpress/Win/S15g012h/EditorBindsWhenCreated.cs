@@ -11,6 +11,6 @@ namespace DevExpress.XtraEditors
     public partial class BaseEdit
     {
         public override BindingContext BindingContext { get => IsHandleCreated ? base.BindingContext : null; set => base.BindingContext = value; }
-        protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); OnBindingContextChanged(EventArgs.Empty); }
+        protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); OnBindingContextChanged(EventArgs.Empty); SledujZdroje(); }
     }
 }
