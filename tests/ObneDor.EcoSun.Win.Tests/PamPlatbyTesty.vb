@@ -1,5 +1,6 @@
 Option Strict Off
 
+Imports System.Xml.Linq
 Imports ObneDor.EcoSun.Win.Pam
 Imports ObneDor.EcoSun.Win.Tests.PamZamestnanecTesty
 Imports ObneDor.EcoSun.Win.Tests.PamVypocetMzdyTesty
@@ -14,7 +15,9 @@ Public Class PamPlatbyTesty
     ''' TlacakPrevodnyPrikaz), which offers the wages to accounts still unpaid, picks the company's account and clicks
     ''' the order button: a payroll payment order from the company's account with one line of his net pay to his IBAN
     ''' is stored, and Homebanking > Príkazy HB lists it (the trade module's right FENREVEL_PRIKAZUHR, given to the
-    ''' administrators, lets GridPrikazyNaUhradu show payroll orders).
+    ''' administrators, lets GridPrikazyNaUhradu show payroll orders). Opened there (Oprava), the order keeps its
+    ''' home-banking type, and "Generovať XML" writes its SEPA (pain.001.001.03) file: 1,040.04 to his IBAN from the
+    ''' company's account.
     ''' </summary>
     <Fact>
     Public Sub PrevodnyPrikazMiezd_VytvoriPrikazNaCistuMzdu()
@@ -23,6 +26,7 @@ Public Class PamPlatbyTesty
             Dim tlacak As String = Nothing
             Dim mzdy As Object = Nothing
             Dim riadky As Integer = -1
+            Dim otvorene As New List(Of String)
             Using zaciatok = KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
                 s.Spusti(
                     Sub(okno)
@@ -77,6 +81,9 @@ Public Class PamPlatbyTesty
                         Dim grid = Otvor(menu, "BarPamPrikazyHB", "GridPrikazyNaUhradu")
                         Dim panel = Vsetky(grid).OfType(Of uPanelGridPrikazyNaUhradu)().First()
                         riadky = panel.GridView.RowCount
+                        ' Oprava opens the stored order (EditPrikaz): "Generovať XML" writes its SEPA file, then Uložiť a zavrieť.
+                        Uloz(Of EditPrikaz)(otvorene, Sub() panel.BarButtonItemOprava.PerformClick(),
+                            Sub(f) Prvok(Of Button)(f, "BSimpleButtonGenerujXML").PerformClick())
                         grid.Close()
                     End Sub)
             End Using
@@ -96,8 +103,16 @@ Public Class PamPlatbyTesty
                 Assert.Equal(enumDruhPamUhrady.Výplata, polozka.DruhPamUhrady)
                 Assert.Equal("SK6609000000005012345678", polozka.BankovyUcetKam.IBAN)
                 Assert.Equal(vypocet.PracPomer.Oid, polozka.OidPracPomeru)
+                Assert.True(prikaz.GenerovaneOK)
             End Using
             Assert.Equal(1, riadky)
+            ' The order's pain.001.001.03 file, read back: his net pay to his IBAN from the company's account.
+            Assert.Equal({"EditPrikaz"}, otvorene)
+            Dim xml = XDocument.Load(Assert.Single(Directory.GetFiles(Path.Combine(s.Adresar, "HB"))))
+            Dim prvky = Function(meno As String) xml.Descendants().Where(Function(e) e.Name.LocalName = meno).Select(Function(e) e.Value).ToList()
+            Assert.Equal("urn:iso:std:iso:20022:tech:xsd:pain.001.001.03", xml.Root.Name.NamespaceName)
+            Assert.Equal({"1040.04"}, prvky("InstdAmt"))
+            Assert.Equal({"SK2411000000002612345678", "SK6609000000005012345678"}, prvky("IBAN"))
         End Using
     End Sub
 
