@@ -86,7 +86,8 @@ Public Class AppModuly
 
     ''' <summary>
     ''' Builds the list of applications this installation runs, one entry per set flag, in field
-    ''' order. Pu maps to PlotySkala and Shop to ESHOP; the other flags map to the enum member
+    ''' order. Pu maps to PlotySkala, Shop to ESHOP and Fenrevel (the trade module, whose bar opens
+    ''' the Oasis menu) to Oasis; the other flags map to the enum member
     ''' of the same name.
     ''' </summary>
     Public Function ZapnuteAplikacie() As List(Of eAplikaciaTyp)
@@ -120,7 +121,7 @@ Public Class AppModuly
             lZoznam.Add(eAplikaciaTyp.PlotySkala)
         End If
         If Me.Fenrevel Then
-            lZoznam.Add(eAplikaciaTyp.Fenrevel)
+            lZoznam.Add(eAplikaciaTyp.Oasis)
         End If
         If Me.Shop Then
             lZoznam.Add(eAplikaciaTyp.ESHOP)

@@ -8,7 +8,8 @@ Public Class BiPrehladTesty
     ''' opens NovyBiPrehlad: the user picks the overview's type and confirms; EditBiPrehlad opens, the user names the
     ''' overview, ticks "Editovať SQL", writes its SQL over the organisations and saves (Uložiť). From the form's BI bar
     ''' the overview's raw data (RawDataGridEditor) show the organisations, and its Excel export (FormExcel) writes an
-    ''' .xlsx whose sheet holds the SQL's columns and rows; Uložiť a zavrieť. The overview is saved with its SQL.
+    ''' .xlsx whose sheet holds the SQL's columns and rows; Uložiť a zavrieť. The overview is saved with its SQL, and the
+    ''' list opened again (the trade module on, whose overviews EcoSun1 belongs to) lists it.
     ''' </summary>
     <Fact>
     Public Sub BiPrehlad_NovySoSQL_ObnovenyAExportovanyDoXlsx()
@@ -16,6 +17,7 @@ Public Class BiPrehladTesty
             Dim otvorene As New List(Of String)
             Dim pravidla As New List(Of String)
             Dim rawData As New List(Of String)
+            Dim vZozname As New List(Of String)
             Dim xlsx As String = Nothing
             Dim tabulka = s.AppData.DictionarySun.GetClassInfo(GetType(tOrganizacia)).TableName
             Dim sql = "SELECT Nazov, ICO FROM " & tabulka & " WHERE ICO IN ('31333532', '35742364') ORDER BY Nazov"
@@ -28,6 +30,8 @@ Public Class BiPrehladTesty
                             uow.CommitChanges()
                         End Using
                         s.AppData.SpolocneAppData.Moduly.BI = True
+                        ' The trade module is on: the overviews of its kind (EcoSun1 among them) are listed.
+                        s.AppData.SpolocneAppData.Moduly.Fenrevel = True
                         okno.PripravOknaNaMenu()
                         If TypeOf okno.MenuMain IsNot MenuBI Then okno.BarManagerMdi.Items.First(Function(i) i.Name = "BarHLAVNE_BI").PerformClick()
                         Assert.IsType(Of MenuBI)(okno.MenuMain)
@@ -81,10 +85,22 @@ Public Class BiPrehladTesty
                             panel.BarButtonItemNovy.PerformClick()
                             Cakaj(Function() If(otvorene.Contains("EditBiPrehlad") AndAlso Not Application.OpenForms.OfType(Of EditBiPrehlad)().Any(Function(x) x.Visible), "zatvorene", Nothing))
                         End Using
+                        ' The list opened again lists the saved overview.
+                        grid.Close()
+                        Cakaj(Function() If(Application.OpenForms.OfType(Of GridBiPrehlady)().Any(), Nothing, "zatvoreny"))
+                        okno.MenuMain.BarManager.Items.First(Function(i) i.Name = "BarButtonItemBiPrehlady").PerformClick()
+                        Dim znovu As Form = Cakaj(Function() Application.OpenForms.OfType(Of GridBiPrehlady)().FirstOrDefault())
+                        Assert.True(znovu IsNot Nothing, "GridBiPrehlady did not open again")
+                        Dim zoznam = DirectCast(znovu.Controls.Find("UPanelGridBI", True).First(), uPanelGridBiPrehlad).GridView
+                        Cakaj(Function() If(zoznam.RowCount > 0, "naplneny", Nothing))
+                        For i = 0 To zoznam.RowCount - 1
+                            vZozname.Add(CStr(zoznam.GetRowCellValue(i, "Popis")))
+                        Next
                     End Sub)
             End Using
             Assert.Empty(pravidla)
             Assert.Equal({"NovyBiPrehlad", "EditBiPrehlad"}, otvorene)
+            Assert.Equal({"Odberatelia"}, vZozname)
             Using uow As New UnitOfWorkEcoSun(s.AppData)
                 Dim prehlad = New XPCollection(Of tBiPrehlad)(uow).Single()
                 Assert.Equal(eBiPrehladTyp.EcoSun1, prehlad.Typ)
