@@ -38,13 +38,14 @@ Public Class GridBiPrehlady
     End Sub
     ''' <summary>
     ''' Each switched-on module adds an OR clause, and overviews with no module are always added
-    ''' too. The incoming criteria is ORed as well, so it widens the list rather than narrowing it.
+    ''' too (an overview of no module, BiUser or BiZdruzeny, stores All, 0). The incoming criteria
+    ''' is ORed as well, so it widens the list rather than narrowing it.
     ''' </summary>
     Private Function GetCriteriaAplikacie(lCriteria As CriteriaOperator) As CriteriaOperator
         For Each vAplikaciaTyp In AplikaciaDataEcoSun.SpolocneAppData.Moduly.ZapnuteAplikacie()
             lCriteria = CriteriaOperator.Or(lCriteria, CriteriaOperator.Parse("Aplikacia=?", vAplikaciaTyp))
         Next
-        lCriteria = CriteriaOperator.Or(lCriteria, CriteriaOperator.Parse("isnull(Aplikacia)"))
+        lCriteria = CriteriaOperator.Or(lCriteria, CriteriaOperator.Parse("isnull(Aplikacia) Or Aplikacia = ?", eAplikaciaTyp.All))
         Return lCriteria
     End Function
 

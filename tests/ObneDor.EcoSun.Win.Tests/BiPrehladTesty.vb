@@ -9,7 +9,8 @@ Public Class BiPrehladTesty
     ''' overview, ticks "Editovať SQL", writes its SQL over the organisations and saves (Uložiť). From the form's BI bar
     ''' the overview's raw data (RawDataGridEditor) show the organisations, and its Excel export (FormExcel) writes an
     ''' .xlsx whose sheet holds the SQL's columns and rows; Uložiť a zavrieť. The overview is saved with its SQL, and the
-    ''' list opened again (the trade module on, whose overviews EcoSun1 belongs to) lists it.
+    ''' list opened again (the trade module on, whose overviews EcoSun1 belongs to) lists it beside an own overview (of no
+    ''' module) saved before.
     ''' </summary>
     <Fact>
     Public Sub BiPrehlad_NovySoSQL_ObnovenyAExportovanyDoXlsx()
@@ -27,6 +28,8 @@ Public Class BiPrehladTesty
                         Using uow As New UnitOfWorkEcoSun(s.AppData)
                             Dim a As New tOrganizacia(uow) With {.Nazov = "Agrofarma Hron s.r.o.", .ICO = "31333532"}
                             Dim b As New tOrganizacia(uow) With {.Nazov = "Betón Zvolen a.s.", .ICO = "35742364"}
+                            ' An own overview of the organisations saved earlier (no module: stored as All).
+                            Dim vlastny As New tBiPrehlad(uow) With {.Popis = "Vlastný", .Typ = eBiPrehladTyp.User, .Tabulka = GetType(tOrganizacia).FullName}
                             uow.CommitChanges()
                         End Using
                         s.AppData.SpolocneAppData.Moduly.BI = True
@@ -100,9 +103,9 @@ Public Class BiPrehladTesty
             End Using
             Assert.Empty(pravidla)
             Assert.Equal({"NovyBiPrehlad", "EditBiPrehlad"}, otvorene)
-            Assert.Equal({"Odberatelia"}, vZozname)
+            Assert.Equal({"Odberatelia", "Vlastný"}, vZozname.OrderBy(Function(x) x).ToArray())
             Using uow As New UnitOfWorkEcoSun(s.AppData)
-                Dim prehlad = New XPCollection(Of tBiPrehlad)(uow).Single()
+                Dim prehlad = New XPCollection(Of tBiPrehlad)(uow).Cast(Of tBiPrehlad)().Single(Function(x) x.Popis = "Odberatelia")
                 Assert.Equal(eBiPrehladTyp.EcoSun1, prehlad.Typ)
                 Assert.True(prehlad.EditSQL)
                 Assert.Equal(sql, prehlad.SQLvyraz)
