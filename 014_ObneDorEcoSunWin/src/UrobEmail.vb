@@ -26,6 +26,9 @@ Public Class UrobEmail
         ' sets prevadzka as a side effect.
         If lkomu IsNot Nothing Then organizacia = CType(NajdiOrg(lkomu), tOrganizacia)
         oaplikaciawin = lapwin
+        ' The current user's mail settings are read before the caller sets a sender of its own (NastavOdosielatela) and
+        ' EmailForm sends, as 041 AplikaciaDataEcosun.PosliMail reads them before each send (s22d).
+        MailyEcoSun.Start(CType(lapwin.AplikaciaData, AplikaciaDataEcosun))
         listek = lListek
         predmet = IbaPovoleneZnakyPredmetu(lpredmet)
         formatMailu = lformatMailu

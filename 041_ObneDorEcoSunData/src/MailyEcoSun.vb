@@ -4,7 +4,8 @@
 ' sender of the next mails; Posli / PosliVratVysledok / PosliSynchronneVratVysledok send at once and
 ' PosliNaPozadi in the background. Outlook, Google and Microsoft 365 ways need Windows or their accounts,
 ' so every way sends through the SMTP server of the settings. With MailyUlozit a copy of each mail is kept
-' as an .eml file in MailyAdresar (SuborEml names the last one).
+' as an .eml file in MailyAdresar (SuborEml names the last one). With the global WebMailyUlozitDoHistorie each mail
+' sent is recorded as tMail and kept as <Oid>.eml in WebMailyHistoriaAdresar, the history GridMaily lists (s22d).
 Imports System.IO
 Imports System.Net
 Imports System.Net.Mail
@@ -21,6 +22,8 @@ Public NotInheritable Class MailyEcoSun
     Private Shared _odosielatelAdresa As String
     Private Shared _skrytaAdresa As String
     Private Shared _ulozitDo As String
+    Private Shared _historiaDo As String
+    Private Shared _aplikaciaData As AplikaciaDataEcosun
 
     ''' <summary>The .eml copy of the last mail sent (empty when copies are not kept).</summary>
     Public Shared Property SuborEml As String = String.Empty
@@ -55,6 +58,9 @@ Public NotInheritable Class MailyEcoSun
             _skrytaAdresa = If(u.MailyPouziSkrytuAdresu, u.MailySkrytaAdresa, String.Empty)
         End If
         _ulozitDo = If(u.MailyUlozit, u.MailyAdresar, String.Empty)
+        Dim g As tNastaveniaEcoSunGlobal = pAplikaciaData.Nastavenia.Global
+        _historiaDo = If(g IsNot Nothing AndAlso g.WebMailyUlozitDoHistorie, g.WebMailyHistoriaAdresar, String.Empty)
+        _aplikaciaData = pAplikaciaData
         _nastavenia = u
         Return Not String.IsNullOrEmpty(_server)
     End Function
@@ -87,6 +93,7 @@ Public NotInheritable Class MailyEcoSun
                     klient.Send(sprava)
                 End Using
                 UlozKopiu(sprava)
+                UlozDoHistorie(sprava)
             End Using
             Return (True, String.Empty)
         Catch ex As Exception
@@ -177,12 +184,37 @@ Public NotInheritable Class MailyEcoSun
     ''' <summary>With a folder for copies set, writes the mail there as .eml and remembers its name in SuborEml.</summary>
     Private Shared Sub UlozKopiu(pSprava As MailMessage)
         If String.IsNullOrEmpty(_ulozitDo) Then Exit Sub
-        Directory.CreateDirectory(_ulozitDo)
-        Dim pred As New HashSet(Of String)(Directory.GetFiles(_ulozitDo, "*.eml"))
-        Using klient As New SmtpClient() With {.DeliveryMethod = SmtpDeliveryMethod.SpecifiedPickupDirectory, .PickupDirectoryLocation = _ulozitDo}
+        SuborEml = UlozEml(pSprava, _ulozitDo)
+    End Sub
+
+    ''' <summary>Writes the mail as an .eml file into the folder; gives the file's path.</summary>
+    Private Shared Function UlozEml(pSprava As MailMessage, pAdresar As String) As String
+        Directory.CreateDirectory(pAdresar)
+        Dim pred As New HashSet(Of String)(Directory.GetFiles(pAdresar, "*.eml"))
+        Using klient As New SmtpClient() With {.DeliveryMethod = SmtpDeliveryMethod.SpecifiedPickupDirectory, .PickupDirectoryLocation = pAdresar}
             klient.Send(pSprava)
         End Using
-        SuborEml = Directory.GetFiles(_ulozitDo, "*.eml").FirstOrDefault(Function(s) Not pred.Contains(s))
+        Return Directory.GetFiles(pAdresar, "*.eml").FirstOrDefault(Function(s) Not pred.Contains(s))
+    End Function
+
+    ''' <summary>
+    ''' With the history folder set, records the mail sent as tMail (sent by SMTP, when, its subject and recipients, the
+    ''' organisation whose contact its first address is, found as 014 uPanelGridUloha finds a mail's sender) and writes
+    ''' it as &lt;Oid&gt;.eml into the folder, the file GridMaily opens.
+    ''' </summary>
+    Private Shared Sub UlozDoHistorie(pSprava As MailMessage)
+        If String.IsNullOrEmpty(_historiaDo) OrElse _aplikaciaData Is Nothing Then Exit Sub
+        Using uow As New UnitOfWorkEcoSun(_aplikaciaData)
+            Dim mail As New tMail(uow) With {.SposobOdoslania = eSposobOdoslania.SMTP, .Datum = DateTime.Now, .Predmet = pSprava.Subject,
+                                             .Komu = String.Join("; ", pSprava.To.Concat(pSprava.CC).Select(Function(a) a.Address))}
+            Dim adresa As String = pSprava.To.Concat(pSprava.CC).FirstOrDefault()?.Address
+            If adresa IsNot Nothing Then
+                Dim cislo = uow.FindObject(Of tKomunikacneCislo)(DevExpress.Data.Filtering.CriteriaOperator.Parse("Upper(Trim([Cislo])) = ?", adresa.Trim().ToUpper()))
+                mail.Organizacia = If(cislo?.Organizacia, If(cislo?.Osoba?.Organizacia, cislo?.Prevadzka?.Organizacia))
+            End If
+            uow.CommitChanges()
+            File.Move(UlozEml(pSprava, _historiaDo), Path.Combine(_historiaDo, mail.Oid.ToString() & ".eml"))
+        End Using
     End Sub
 
 End Class
