@@ -22,7 +22,8 @@ Public Class GridMaily
     ''' before it is bound.
     ''' </summary>
     Private Sub OnGridLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim lUow As New UnitOfWorkSun(AplikaciaData)
+        ' An EcoSun unit of work: a mail's organisation (tOrganizacia) loads only in one (s22d).
+        Dim lUow As New UnitOfWorkEcoSun(AplikaciaData)
         Dim lCollectionSource As New XPServerCollectionSourceSun(lUow, GetType(tMail))
         uPanelGrid.ZapniLenPrezeranie()
         uPanelGrid.InitAsParent(lCollectionSource, Nothing, AplikaciaWin, False, False)

@@ -12,7 +12,8 @@ Public Class CrmMailTesty
     ''' its folder are set. CRM -> Organizácie, the organisation's row, the list's mail menu "send by the CRM window"
     ''' (uPanelGrid BarButtonSendCRMkom) opens EmailForm addressed to the contact; the user enters the subject and text
     ''' and presses Odoslať. The stand-in receives the mail for the contact's address, and the database holds it as tMail
-    ''' of the organisation, with its subject, its address and its .eml (named by its Oid) in the history folder.
+    ''' of the organisation, with its subject, its address and its .eml (named by its Oid) in the history folder; System ->
+    ''' "História e-mailov" lists it.
     ''' </summary>
     <Fact>
     Public Sub Organizacia_MailOknomCrm_OdoslanyAZaznamenanyPriOrganizacii()
@@ -22,6 +23,7 @@ Public Class CrmMailTesty
             Dim historia = Path.Combine(s.Adresar, "historia")
             Dim orgOid As Guid
             Dim mailOkno As Boolean = False
+            Dim vHistorii As Boolean = False
             Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
                 s.Spusti(
                     Sub(okno)
@@ -67,9 +69,19 @@ Public Class CrmMailTesty
                             polozka.PerformClick()
                             CrmOknaTesty.Cakaj(Function() If(mailOkno AndAlso Not Application.OpenForms.OfType(Of EmailForm)().Any(Function(x) x.Visible), "zatvorene", Nothing))
                         End Using
+                        ' System -> "História e-mailov" lists the mail sent (GridMaily).
+                        Using KedSaOtvori(Of GridMaily)(
+                            Sub(f)
+                                Dim p = DirectCast(f.Controls.Find("uPanelGrid", True).First(), uPanelGrid)
+                                vHistorii = CrmOknaTesty.Cakaj(Function() If(Enumerable.Range(0, p.GridView.RowCount).Any(Function(i) TryCast(p.GridView.GetRow(i), tMail)?.Predmet = predmet), "ano", Nothing)) IsNot Nothing
+                                f.Close()
+                            End Sub)
+                            okno.BarManagerMdi.Items.First(Function(i) i.Name = "BarButtonItemHistoriaEmailov").PerformClick()
+                        End Using
                     End Sub)
             End Using
             Assert.True(mailOkno, "the CRM mail window did not open; " & String.Join(" | ", s.Hlasky))
+            Assert.True(vHistorii, "the mail is not listed in the e-mail history")
             Assert.NotNull(CrmOknaTesty.Cakaj(Function() If(smtp.Messages.Count > 0, "prijaty", Nothing)))
             Dim sprava = smtp.Messages.Single()
             Assert.Equal({adresa}, sprava.Recipients)
