@@ -12,7 +12,8 @@ Public Class FakturaVystavenaTesty
     ''' invoice. Its items stay locked while no partner is given (the form's own check, NastavGridPoloziek) and open once
     ''' the partner is picked. On the items tab Nový opens EditPolVE: the warehouse and the stock card are picked, 2 pieces
     ''' at 10.00 are saved (the name and price the form fills from the card are still open: see the README). Uložiť a zavrieť stores the invoice with its partner and
-    ''' its line (read back from the database) and its totals: base 20.00, VAT 23 % 4.60, 24.60 with VAT.
+    ''' its line (read back from the database) and its totals: base 20.00, VAT 23 % 4.60, 24.60 with VAT. It takes the
+    ''' first number of the year's invoice series, and a second invoice saved after it the next one.
     ''' </summary>
     <Fact>
     Public Sub FakturaVystavena_PolozkyAzPoZadaniPartnera_UlozisaSPartnerom()
@@ -30,13 +31,15 @@ Public Class FakturaVystavenaTesty
                         Dim orgOid As Guid, typOid As Guid
                         Using uow As New UnitOfWorkEcoSun(s.AppData)
                             Dim firma As New tOrganizacia(uow) With {.Nazov = "Stavebniny Zvolen s.r.o.", .ICO = "31333532"}
+                            ' An invoice names the own bank account (tDokladValidator.ValidaciaVlastnyBU): the own organisation's main one.
+                            Dim banka As New tBankovyUstav(uow) With {.Kod = "1100", .Nazov = "Tatra banka", .SWIFT = "TATRSKBX"}
+                            firma.HlavnyUcet = New tBankovyUcet(uow) With {.Organizacia = firma, .BankUstav = banka, .IBAN = "SK2411000000002612345678", .NazovBankovehoUctu = "Stavebniny Zvolen"}
                             Dim org As New tOrganizacia(uow) With {.Nazov = "Stavby Hron s.r.o.", .ICO = "36000011"}
-                            ' The issued-invoice type (movement 202), as the year's initialisation may have made it.
-                            Dim typ = New XPQuery(Of tDokladTyp)(uow).FirstOrDefault(Function(t) t.TypPohybu.Kod = 202 AndAlso Not t.Neplatny)
-                            If typ Is Nothing Then
-                                Dim pohyb = New XPQuery(Of tTypPohybu)(uow).FirstOrDefault(Function(t) t.Kod = 202)
-                                typ = New tDokladTyp(uow) With {.Kod = "FV", .Nazov = "Faktúra vystavená", .TypPohybu = pohyb}
-                            End If
+                            ' The issued-invoice type 200-00 "Výdaj externý", which the year's set-up (041
+                            ' VytvorTypDokladu) joins to the series "Výdaj externý FA". (202-00, the SHOP sale on a
+                            ' receipt, has no invoice series: its number is the fiscal receipt's, and
+                            ' NajdiMaxCisloDokladu gives it 0.)
+                            Dim typ = New XPQuery(Of tDokladTyp)(uow).First(Function(t) t.Kod = "200-00")
                             ' The stock card sold: its catalogue item with the 23 % VAT rate, the unit and the selling price.
                             Dim sklad As New tSklad(uow) With {.Cislo = "1", .Nazov = "Hlavný sklad"}
                             Dim dph As New tDphSadzba(uow) With {.Percento = 23D, .TypDph = eDphTyp.Základná, .Uroven = eDphUroven.Prvá, .PlatnostOd = New Date(2000, 1, 1), .PlatnostDo = New Date(2099, 12, 31)}
@@ -136,6 +139,15 @@ Public Class FakturaVystavenaTesty
                 Assert.Equal(2D, riadok.Vydaj)
                 Assert.Equal(20D, riadok.SpoluBezDPH)
                 Assert.Equal({20D, 4.6D, 24.6D}, {faktura.ZakladZakladna, faktura.DphZakladna, faktura.CelkomZakladna})
+                ' Its number is the first of the year's invoice series (yy000001).
+                Assert.Equal("Výdaj externý FA", faktura.Typ.CiselnyRad2.Nazov)
+                Dim prve As Long = 1000000L * (faktura.Datum.Year Mod 100) + 1
+                Assert.Equal(prve, faktura.CisloFa)
+                ' A second invoice of the type saved after it takes the next number.
+                Dim druha As New tDokladVE(uow) With {.Organizacia = faktura.Organizacia, .FA = True}
+                druha.Typ = faktura.Typ
+                uow.CommitChanges()
+                Assert.Equal(prve + 1, druha.CisloFa)
             End Using
         End Using
     End Sub
