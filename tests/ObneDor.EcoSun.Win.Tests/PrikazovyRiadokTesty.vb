@@ -1,4 +1,6 @@
 Imports System.Diagnostics
+Imports System.Xml.Linq
+Imports WebServers.StandIn
 
 ''' <summary>
 ''' The program's command line (039 Start.Main; 036 SpustacieParametreFw.PreverArgumenty; 014
@@ -117,6 +119,99 @@ Public Class PrikazovyRiadokTesty
             Assert.Equal(2, proces.ExitCode)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The bank statement job against the bank's API (the Tatra banka stand-in, its address in the program's setting
+    ''' ApiTatrabanka.Url): a bank account linked to the API account (APITB_PlatnyPristup, APITB_AccountId, as the linking
+    ''' leaves it) and the access token in the accounting settings (both stored through the program's own encryption
+    ''' converter). -APITBvypis:ObneDor 7 true false ends with 0 and stores the booked movements since the last load as one
+    ''' bank statement of that bank: amounts signed, the partner, the symbols from the end-to-end reference, the
+    ''' transaction's id; a movement booked before the last load is not asked for.
+    ''' </summary>
+    <Fact>
+    Public Sub VypisBanky_ZApiBankyUlozPohybyKod0()
+        Dim server As New TatrabankaServer()
+        Dim ucet = server.AddAccount("SK3111000000002612345678", "EUR", "ObneDor s.r.o.")
+        server.GrantToken("at-7f3c", ucet)
+        Dim dnes = DateTime.Today
+        Dim bankaOid = Guid.NewGuid().ToString()
+        Dim prijem = server.Book(ucet, 1234.5D, dnes.AddDays(-1), "Odberateľ a.s.", "SK8975000000000012345671", "Faktúra 2026017", "/VS2026017/SS11/KS0308")
+        Dim platba = server.Book(ucet, -89.9D, dnes, "Dodávateľ s.r.o.", "SK6807200002891987426353", "Nájom december", "/VS555")
+        server.Book(ucet, 10D, dnes.AddDays(-9), "Starý príjem", "SK0000000000000000000000", "pred posledným načítaním", "/VS1")
+
+        Using proxy As New LoopbackProxy(server)
+            Dim config = Path.Combine(p.Adresar, "ObneDor.EcoSun.exe.config")
+            Dim xml = XDocument.Load(config)
+            Dim nastavenia = xml.Root.Element("appSettings")
+            If nastavenia Is Nothing Then
+                nastavenia = New XElement("appSettings")
+                xml.Root.Element("startup").AddAfterSelf(nastavenia)
+            End If
+            nastavenia.Add(New XElement("add", New XAttribute("key", "ApiTatrabanka.Url"), New XAttribute("value", $"http://127.0.0.1:{proxy.Port}/premium")))
+            xml.Save(config)
+
+            Dim sifra = Function(t As Type, vlastnost As String, hodnota As String) CType(t.GetProperty(vlastnost).GetCustomAttributes(GetType(ValueConverterAttribute), True).Cast(Of ValueConverterAttribute)().Single().Converter.ConvertToStorageType(hodnota), Byte())
+            Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(p.Adresar, "EcosunDB.db"))
+                c.Open()
+                Dim tBanky = TabulkaRoka(c, "tBanka")
+                Using cmd = c.CreateCommand()
+                    cmd.CommandText = $"INSERT INTO ""{tBanky}"" (Oid, CisloBanky, Nazov, BankaIBAN, Devizova, APITB_PlatnyPristup, APITB_AccountId, APITB_DatumPoslednehoNacitania, OptimisticLockField) " &
+                        "VALUES (@oid, '7', 'Tatra banka', 'SK31 1100 0000 0026 1234 5678', 0, 1, @ucet, @od, 0)"
+                    cmd.Parameters.AddWithValue("@oid", bankaOid)
+                    cmd.Parameters.AddWithValue("@ucet", sifra(GetType(tBanka), NameOf(tBanka.APITB_AccountId), ucet))
+                    cmd.Parameters.AddWithValue("@od", dnes.AddDays(-3).ToString("yyyy-MM-dd HH:mm:ss"))
+                    cmd.ExecuteNonQuery()
+                End Using
+                ' The settings record exists once a start has read it (the program keeps one); else it is made here.
+                Using cmd = c.CreateCommand()
+                    cmd.CommandText = "UPDATE tNastaveniaPuGlobal SET APITB_AccessToken = @at, APITB_DatumPlatnostiAT = @doAT, APITB_DatumPlatnostiRT = @doRT"
+                    cmd.Parameters.AddWithValue("@at", sifra(GetType(tNastaveniaPuGlobal), NameOf(tNastaveniaPuGlobal.APITB_AccessToken), "at-7f3c"))
+                    cmd.Parameters.AddWithValue("@doAT", dnes.AddDays(180).ToString("yyyy-MM-dd HH:mm:ss"))
+                    cmd.Parameters.AddWithValue("@doRT", dnes.AddDays(365).ToString("yyyy-MM-dd HH:mm:ss"))
+                    If cmd.ExecuteNonQuery() = 0 Then
+                        cmd.CommandText = "INSERT INTO tNastaveniaPuGlobal (Oid, APITB_AccessToken, APITB_DatumPlatnostiAT, APITB_DatumPlatnostiRT, OptimisticLockField) VALUES (@oid, @at, @doAT, @doRT, 0)"
+                        cmd.Parameters.AddWithValue("@oid", Guid.NewGuid().ToString())
+                        cmd.ExecuteNonQuery()
+                    End If
+                End Using
+            End Using
+
+            Using proces = p.Spusti("-APITBvypis:ObneDor 7 true false")
+                Dim skoncil = proces.WaitForExit(420000)
+                If Not skoncil Then Program.Ukonci(proces)
+                Assert.True(skoncil, "the bank statement run did not end")
+                Assert.Equal(0, proces.ExitCode)
+            End Using
+            Assert.Contains(server.Requests, Function(r) r.Path = $"/premium/production/v3/accounts/{ucet}/transactions?dateFrom={dnes.AddDays(-3):yyyy-MM-dd}&dateTo={dnes:yyyy-MM-dd}&bookingStatus=booked" AndAlso r.Headers("Authorization") = "Bearer at-7f3c")
+        End Using
+        Assert.Contains("dokladov: 1.", File.ReadAllText(Path.Combine(p.Adresar, "Log", "ApiTatrabanky_BV_CommandLine.log")))
+
+        Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(p.Adresar, "EcosunDB.db"))
+            c.Open()
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = $"SELECT p.APITB_IdTransakcie, p.Ciastka, p.Komu, p.IBANPartnera, p.VS, p.SS, p.KS, p.Poznamka, d.CisloDokladu FROM ""{TabulkaRoka(c, "tBankovyDokladPol")}"" p " &
+                    $"JOIN ""{TabulkaRoka(c, "tBankovyDoklad")}"" d ON d.Oid = p.BankovyDoklad WHERE d.Banka = @banka AND p.GCRecord IS NULL ORDER BY p.Polozka"
+                cmd.Parameters.AddWithValue("@banka", bankaOid)
+                Dim riadky As New List(Of String)
+                Using r = cmd.ExecuteReader()
+                    While r.Read()
+                        riadky.Add(String.Join("|", Enumerable.Range(0, r.FieldCount).Select(Function(i) If(r.IsDBNull(i), "", Convert.ToString(r.GetValue(i), Globalization.CultureInfo.InvariantCulture)))))
+                    End While
+                End Using
+                Assert.Equal({$"{prijem}|1234.5|Odberateľ a.s.|SK8975000000000012345671|2026017|11|0308|Faktúra 2026017|1",
+                              $"{platba}|-89.9|Dodávateľ s.r.o.|SK6807200002891987426353|555|||Nájom december|1"}, riadky.ToArray())
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>The table of the class for the environment's year (tBanka_2026).</summary>
+    Private Shared Function TabulkaRoka(c As System.Data.SQLite.SQLiteConnection, trieda As String) As String
+        Using cmd = c.CreateCommand()
+            cmd.CommandText = "SELECT name FROM sqlite_master WHERE type = 'table' AND name LIKE @meno ESCAPE '\' ORDER BY name DESC"
+            cmd.Parameters.AddWithValue("@meno", trieda & "\_%")
+            Return CStr(cmd.ExecuteScalar())
+        End Using
+    End Function
 
     ''' <summary>
     ''' -ZAL: backs the named environment up as the system user and ends: the backup window counts down and backs up into
