@@ -225,9 +225,9 @@ Public Class uPanelGridObjednavkyFS
                     If ParentDokladFS.MaNapojenePol Or Not MajuSpolocnePol(Me.ParentDokladFS, ZoznamObjednavok) Then
                         'Napojenie samotné
                         If oAplikaciaData.SpolocneAppData.DebugVybavObjednavky Then
-                            ParentDokladFS.NapojObjednavky(vybraneObjednavky, eSposobNapojeniaObj.KopiaPolozky, eSposobOceneniaPoloziekObj.PodlaOBJ, eSposobUplateniaZliav.NeUplatňovať) '  s prevodom suborov
+                            ParentDokladFS.NapojObjednavky(vybraneObjednavky, eSposobNapojeniaObj.Pripojit, eSposobOceneniaPoloziekObj.PodlaOBJ, eSposobUplateniaZliav.NeUplatňovať) '  s prevodom suborov
                         Else
-                            NapojObjednavkyNaFA(ParentDokladFS, vybraneObjednavky, eSposobNapojeniaObj.KopiaPolozky, eSposobOceneniaPoloziekObj.PodlaOBJ, eSposobUplateniaZliav.NeUplatňovať) '  s prevodom suborov
+                            NapojObjednavkyNaFA(ParentDokladFS, vybraneObjednavky, eSposobNapojeniaObj.Pripojit, eSposobOceneniaPoloziekObj.PodlaOBJ, eSposobUplateniaZliav.NeUplatňovať) '  s prevodom suborov
                         End If
                     Else
                         ' Reached when the document has no linked items yet but shares a catalogue
