@@ -62,10 +62,13 @@ namespace ObneDor.NmvsApiClient
                     string error;
                     try
                     {
-                        G110VerifyResponse answer = await client.G110VerifyAsync(CreateG110Request(product, serialNumber)).ConfigureAwait(false);
-                        error = GetError(answer?.G110Response);
+                        // The synchronous operation on a worker thread: Mono's WCF does not give the Task twin its
+                        // operation's XmlSerializer format (it sends a data contract and awaits a wrapped answer).
+                        G110Request request = CreateG110Request(product, serialNumber);
+                        G110Response answer = await Task.Run(() => client.G110Verify(request)).ConfigureAwait(false);
+                        error = GetError(answer);
                         if (error == null)
-                            verification = ToPackVerification(serialNumber, answer.G110Response.Pack);
+                            verification = ToPackVerification(serialNumber, answer.Pack);
                     }
                     catch (Exception ex)
                     {

@@ -5,6 +5,8 @@
 // and reads, in the generated style, with their types SinglePackRequestHeader_Type, SinglePackRequestProduct_Type,
 // SinglePackRequestPack_Type, SinglePackResponseHeader_Type and SinglePackResponsePack_Type at the end of this file.
 // They are written from that caller alone, not from the service's published description.
+// Round 22, c: the G110 body members also name their namespace as an XmlElement, as Mono's XmlSerializer format
+// otherwise writes and reads the body element in no namespace.
 namespace ObneDor.NmvsApiClient.SinglePackServices {
     
     [System.Diagnostics.DebuggerStepThroughAttribute()]
@@ -34,6 +36,7 @@ namespace ObneDor.NmvsApiClient.SinglePackServices {
     public partial class G110VerifyRequest {
         
         [System.ServiceModel.MessageBodyMemberAttribute(Namespace="urn:wsdltypes.nmvs.eu:v5.0", Order=0)]
+        [System.Xml.Serialization.XmlElementAttribute(Namespace="urn:wsdltypes.nmvs.eu:v5.0")]
         public G110Request G110Request;
     }
     
@@ -44,6 +47,7 @@ namespace ObneDor.NmvsApiClient.SinglePackServices {
     public partial class G110VerifyResponse {
         
         [System.ServiceModel.MessageBodyMemberAttribute(Namespace="urn:wsdltypes.nmvs.eu:v5.0", Order=0)]
+        [System.Xml.Serialization.XmlElementAttribute(Namespace="urn:wsdltypes.nmvs.eu:v5.0")]
         public G110Response G110Response;
     }
     
