@@ -21,6 +21,8 @@ Partial Public Class SpustacieParametreFw
         For i As Integer = 1 To argumenty.Length - 1
             Dim arg As String = If(argumenty(i), String.Empty).Trim()
             If arg.Length = 0 Then Continue For
+            ' The scheduled task's form (014 parEFaktura): -rSpustiOdosielanieEFaktur -dp="Prostredie".
+            If arg.StartsWith("-dp=", StringComparison.OrdinalIgnoreCase) Then volaneProstredie = arg.Substring(4).Trim(""""c, " "c) : Continue For
             If arg.StartsWith("-") Then
                 If spustanciParam.Length > 0 Then Continue For
                 Dim dvojbodka As Integer = arg.IndexOf(":"c)
@@ -33,6 +35,8 @@ Partial Public Class SpustacieParametreFw
                 End If
                 ' A batch switch runs without a user: Info shows no message (002's BangJoo windows switch it off again).
                 Systemove.IsBackgroundProcess = Not Interaktivne.Contains(spustanciParam, StringComparer.OrdinalIgnoreCase)
+                ' A batch switch logs in as the program's system user (the task runs under the system account).
+                If Systemove.IsBackgroundProcess AndAlso pouzivatel_m.Length = 0 Then pouzivatel_m = "Systém" : pouzivatel_h = "system"
                 LogPrikazovehoRiadka.RozpoznanyPrikaz(spustanciParam)
             ElseIf String.IsNullOrEmpty(volanySubor) AndAlso (spustanciParam.Length > 0 OrElse IO.File.Exists(arg)) Then
                 volanySubor = arg
