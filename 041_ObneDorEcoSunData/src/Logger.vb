@@ -8,8 +8,8 @@ Public Module Logger
     Public Function GetLogger(appData As AplikaciaData, Optional fileName As String = "LogSubor", Optional postfixtime As Boolean = True, Optional postfixDate As Boolean = True, Optional oddelovatPodciarknikom As Boolean = True,
 Optional filePostfix As String = "txt", Optional dir As String = "") As IFileLogger
 
-        Return SunLogger.GetLogger(appData, fileName, postfixtime, postfixDate, oddelovatPodciarknikom,
-filePostfix, dir)
+        Return New FileLoggerEcoSun(SunLogger.GetLogger(appData, fileName, postfixtime, postfixDate, oddelovatPodciarknikom,
+filePostfix, dir))
 
     End Function
 End Module
