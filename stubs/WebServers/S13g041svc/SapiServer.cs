@@ -21,7 +21,7 @@ using Newtonsoft.Json.Linq;
 
 namespace WebServers.StandIn
 {
-    public class SapiServer : IHttpHost
+    public partial class SapiServer : IHttpHost
     {
         private static readonly XNamespace Cbc = "urn:oasis:names:specification:ubl:schema:xsd:CommonBasicComponents-2";
         private static readonly XNamespace Cac = "urn:oasis:names:specification:ubl:schema:xsd:CommonAggregateComponents-2";
@@ -54,6 +54,7 @@ namespace WebServers.StandIn
                 string path = r.Path.Split('?')[0];
                 if (r.Method == "POST" && path == "/sapi/auth/token") return Token(r);
                 if (r.Method == "POST" && path == "/sapi/document/send") return Send(r);
+                if (path.StartsWith("/sapi/document/receive", StringComparison.Ordinal)) return Receive(r, path);
                 if (r.Method == "GET" && path.StartsWith("/v1/sent-documents/", StringComparison.Ordinal)) return State(r, Uri.UnescapeDataString(path.Substring("/v1/sent-documents/".Length)));
                 return Error(404, "NOT_FOUND", "not_found", "Unknown endpoint " + path);
             }
