@@ -204,6 +204,156 @@ Public Class PrikazovyRiadokTesty
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The EDI order import (-rImportEdiObj, the environment after its colon) logs in as the system user and imports each
+    ''' text file of the EDI folder of the Oasis settings (Edi_cestaPreImport) as a received order of the EDI document type
+    ''' (Edi_kodTypuDokladuPreImportObj) for the buyer found by its EAN, its lines on the cards of the EDI warehouse
+    ''' (Edi_cisloSkladuPreImportPoloziekObj); the file is moved into "Spracovane" and the run ends with 0.
+    ''' </summary>
+    <Fact>
+    Public Sub ImportEdiObjednavok_UlozObjednavkuSPolozkamiKod0()
+        Dim edi = Path.Combine(p.Adresar, "edi")
+        Directory.CreateDirectory(edi)
+        Dim odberatel = Guid.NewGuid().ToString()
+        Dim karta = Guid.NewGuid().ToString()
+        Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(p.Adresar, "EcosunDB.db"))
+            c.Open()
+            VlastnaOrganizacia(c)
+            Dim sklad = Guid.NewGuid().ToString()
+            Dim katalog = Guid.NewGuid().ToString()
+            Vloz(c, "INSERT INTO tOrganizacia (Oid, Nazov, EAN, ObjectType, OptimisticLockField) VALUES (@oid, 'Odberateľ a.s.', '8588000000017', (SELECT OID FROM XPObjectType WHERE TypeName = 'ObneDor.EcoSun.Data.tOrganizacia'), 0)", odberatel)
+            Vloz(c, $"INSERT INTO ""{TabulkaRoka(c, "tSklad")}"" (Oid, Cislo, Nazov, OptimisticLockField) VALUES (@oid, 'EDI', 'Sklad EDI', 0)", sklad)
+            Vloz(c, $"INSERT INTO ""{TabulkaRoka(c, "tKatalog")}"" (Oid, Cislo, Nazov, DphSadzba, OptimisticLockField) VALUES (@oid, 'ML-100', 'Mlieko 1 l', (SELECT Oid FROM tDphSadzba WHERE Percento = 23), 0)", katalog)
+            Vloz(c, $"INSERT INTO ""{TabulkaRoka(c, "tKarta")}"" (Oid, Katalog, Sklad, OptimisticLockField) VALUES (@oid, @p1, @p2, 0)", karta, katalog, sklad)
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = "UPDATE tNastaveniaOasisGlobal SET Edi_cestaPreImport = @cesta, Edi_kodTypuDokladuPreImportObj = '400-00', Edi_cisloSkladuPreImportPoloziekObj = 'EDI'"
+                cmd.Parameters.AddWithValue("@cesta", edi)
+                Assert.Equal(1, cmd.ExecuteNonQuery())
+            End Using
+        End Using
+        ' HDR: the order number at 3, its date at 18, the buyer's EAN at 60, the dispatch date at 111; LIN: the
+        ' catalogue number at 32, the quantity at 59.
+        File.WriteAllText(Path.Combine(edi, "obj42.txt"),
+            "HDR" & "OBJ2026-0042".PadRight(15) & "20261215" & New String(" "c, 34) & "8588000000017".PadRight(17) & New String(" "c, 34) & "20261218" & vbCrLf &
+            "LIN" & New String(" "c, 29) & "ML-100".PadRight(25) & "  " & "24.000".PadLeft(12) & vbCrLf & "COV" & vbCrLf)
+
+        Using proces = p.Spusti("-rImportEdiObj:ObneDor")
+            Dim skoncil = proces.WaitForExit(420000)
+            If Not skoncil Then Program.Ukonci(proces)
+            Assert.True(skoncil, "the EDI import run did not end")
+            Assert.Equal(0, proces.ExitCode)
+        End Using
+        Assert.True(File.Exists(Path.Combine(edi, "Spracovane", "obj42.txt")), File.ReadAllText(Path.Combine(p.Adresar, "LogFiles", "EDI_import.txt")))
+
+        Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(p.Adresar, "EcosunDB.db"))
+            c.Open()
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = $"SELECT d.VS, d.CisloExternejOBJ, t.Kod, date(d.Datum), date(d.DatumExpedicie), CAST(d.OBJ AS INTEGER), p.SkladKarta, p.Vydaj FROM ""{TabulkaRoka(c, "tDokladOPF")}"" d " &
+                    $"JOIN ""{TabulkaRoka(c, "tDokladTyp")}"" t ON t.Oid = d.Typ LEFT JOIN ""{TabulkaRoka(c, "tPolOPF")}"" p ON p.DokladODPFV = d.Oid AND p.GCRecord IS NULL " &
+                    "WHERE d.Organizacia = @org AND d.GCRecord IS NULL"
+                cmd.Parameters.AddWithValue("@org", odberatel)
+                Dim riadky As New List(Of String)
+                Using r = cmd.ExecuteReader()
+                    While r.Read()
+                        riadky.Add(String.Join("|", Enumerable.Range(0, r.FieldCount).Select(Function(i) If(r.IsDBNull(i), "", Convert.ToString(r.GetValue(i), Globalization.CultureInfo.InvariantCulture)))))
+                    End While
+                End Using
+                Assert.Equal({$"OBJ2026-0042|OBJ2026-0042|400-00|2026-12-15|2026-12-18|1|{karta}|24"}, riadky.ToArray())
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The receipt of e-invoices as the scheduled task runs it (014 parEFaktura: -rSpustiPrijatieEFaktur -dp="&lt;environment&gt;")
+    ''' logs in as the system user and fetches, from the SAPI-SK access point (the stand-in, reached through the process's
+    ''' web proxy) with the demo account of the e-invoice settings, the documents received for the own organisation's Peppol
+    ''' address (0245:DIČ): each is stored as a received e-invoice (state Stiahnutá, the number, supplier, DIČ and total
+    ''' from its UBL XML) and acknowledged at the access point; the run ends with 0.
+    ''' </summary>
+    <Fact>
+    Public Sub PrijatieEFaktur_UlozPrijatuEfakturuAPotvrdKod0()
+        Dim sapi As New SapiServer()
+        sapi.AddClient("ecosun-demo", "demo-tajomstvo")
+        Dim ubl = "<?xml version=""1.0"" encoding=""UTF-8""?>" &
+            "<Invoice xmlns=""urn:oasis:names:specification:ubl:schema:xsd:Invoice-2"" xmlns:cac=""urn:oasis:names:specification:ubl:schema:xsd:CommonAggregateComponents-2"" xmlns:cbc=""urn:oasis:names:specification:ubl:schema:xsd:CommonBasicComponents-2"">" &
+            "<cbc:CustomizationID>urn:cen.eu:en16931:2017#compliant#urn:fdc:peppol.eu:2017:poacc:billing:3.0</cbc:CustomizationID><cbc:ID>2026000117</cbc:ID>" &
+            "<cbc:IssueDate>2026-12-14</cbc:IssueDate><cbc:DueDate>2026-12-28</cbc:DueDate><cbc:InvoiceTypeCode>380</cbc:InvoiceTypeCode><cbc:DocumentCurrencyCode>EUR</cbc:DocumentCurrencyCode>" &
+            "<cac:AccountingSupplierParty><cac:Party><cbc:EndpointID schemeID=""0245"">2021111111</cbc:EndpointID><cac:PartyLegalEntity><cbc:RegistrationName>Dodávateľ s.r.o.</cbc:RegistrationName><cbc:CompanyID schemeID=""0245"">2021111111</cbc:CompanyID></cac:PartyLegalEntity></cac:Party></cac:AccountingSupplierParty>" &
+            "<cac:AccountingCustomerParty><cac:Party><cbc:EndpointID schemeID=""0245"">2020000001</cbc:EndpointID><cac:PartyLegalEntity><cbc:RegistrationName>ObneDor s.r.o.</cbc:RegistrationName></cac:PartyLegalEntity></cac:Party></cac:AccountingCustomerParty>" &
+            "<cac:LegalMonetaryTotal><cbc:LineExtensionAmount currencyID=""EUR"">100.00</cbc:LineExtensionAmount><cbc:TaxExclusiveAmount currencyID=""EUR"">100.00</cbc:TaxExclusiveAmount><cbc:TaxInclusiveAmount currencyID=""EUR"">123.00</cbc:TaxInclusiveAmount><cbc:PayableAmount currencyID=""EUR"">123.00</cbc:PayableAmount></cac:LegalMonetaryTotal>" &
+            "</Invoice>"
+        Dim id = sapi.Deliver("0245:2021111111", "0245:2020000001", "2026000117", ubl)
+        Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(p.Adresar, "EcosunDB.db"))
+            c.Open()
+            VlastnaOrganizacia(c)
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = "UPDATE tNastaveniaOasisGlobal SET Efaktura = 1, eFakturyPrijimat = 1, eFakturaDemo = 1, eFakturaDemoClientID = 'ecosun-demo', eFakturaDemoClientSecret = 'demo-tajomstvo'"
+                Assert.Equal(1, cmd.ExecuteNonQuery())
+            End Using
+        End Using
+
+        Using proxy As New LoopbackProxy(sapi)
+            Dim povodny = {Environment.GetEnvironmentVariable("https_proxy"), Environment.GetEnvironmentVariable("http_proxy")}
+            Environment.SetEnvironmentVariable("https_proxy", proxy.Address.ToString())
+            Environment.SetEnvironmentVariable("http_proxy", proxy.Address.ToString())
+            Try
+                Using proces = p.Spusti("-rSpustiPrijatieEFaktur -dp=""ObneDor""")
+                    Dim skoncil = proces.WaitForExit(420000)
+                    If Not skoncil Then Program.Ukonci(proces)
+                    Assert.True(skoncil, "the e-invoice receipt run did not end")
+                    Assert.Equal(0, proces.ExitCode)
+                End Using
+            Finally
+                Environment.SetEnvironmentVariable("https_proxy", povodny(0))
+                Environment.SetEnvironmentVariable("http_proxy", povodny(1))
+            End Try
+        End Using
+        Assert.Equal("ACKNOWLEDGED", CStr(sapi.Received(id)("status")))
+
+        Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(p.Adresar, "EcosunDB.db"))
+            c.Open()
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = $"SELECT Stav, CisloDokladu, NazovOrganizacie, DICOrganizacie, CelkovaSumaSDPH, CAST(DemoRezim AS INTEGER) FROM ""{TabulkaRoka(c, "tEfakturaPrijata")}"" WHERE DocumentId = @id AND GCRecord IS NULL"
+                cmd.Parameters.AddWithValue("@id", id)
+                Using r = cmd.ExecuteReader()
+                    Assert.True(r.Read(), "no received e-invoice stored")
+                    Assert.Equal("101|2026000117|Dodávateľ s.r.o.|2021111111|123|1", String.Join("|", Enumerable.Range(0, r.FieldCount).Select(Function(i) If(r.IsDBNull(i), "", Convert.ToString(r.GetValue(i), Globalization.CultureInfo.InvariantCulture)))))
+                End Using
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>The own organisation of the environment (once): a Slovak company with its DIČ (its Peppol address 0245:2020000001).</summary>
+    Private Shared Sub VlastnaOrganizacia(c As System.Data.SQLite.SQLiteConnection)
+        Using cmd = c.CreateCommand()
+            cmd.CommandText = "SELECT VlastnaOrganizacia FROM tNastaveniaEcoSunGlobal"
+            If Not IsDBNull(If(cmd.ExecuteScalar(), DBNull.Value)) Then Return
+        End Using
+        Dim stat = Guid.NewGuid().ToString()
+        Dim adresa = Guid.NewGuid().ToString()
+        Dim firma = Guid.NewGuid().ToString()
+        Vloz(c, "INSERT INTO tStat (Oid, Stat, Skratka2, Skratka3, OptimisticLockField) VALUES (@oid, 'Slovensko', 'SK', 'SVK', 0)", stat)
+        Vloz(c, "INSERT INTO tAdresa (Oid, Ulica, Mesto, PSC, Stat, OptimisticLockField) VALUES (@oid, 'Hlavná 1', 'Košice', '04001', @p1, 0)", adresa, stat)
+        Vloz(c, "INSERT INTO tOrganizacia (Oid, Nazov, DIC, ICDPH, FakturacnaAdresa, ObjectType, OptimisticLockField) VALUES (@oid, 'ObneDor s.r.o.', '2020000001', 'SK2020000001', @p1, (SELECT OID FROM XPObjectType WHERE TypeName = 'ObneDor.EcoSun.Data.tOrganizacia'), 0)", firma, adresa)
+        Using cmd = c.CreateCommand()
+            cmd.CommandText = "UPDATE tNastaveniaEcoSunGlobal SET VlastnaOrganizacia = @oid"
+            cmd.Parameters.AddWithValue("@oid", firma)
+            Assert.Equal(1, cmd.ExecuteNonQuery())
+        End Using
+    End Sub
+
+    ''' <summary>Runs the INSERT with the new row's Oid as @oid and the further values as @p1, @p2.</summary>
+    Private Shared Sub Vloz(c As System.Data.SQLite.SQLiteConnection, sql As String, oid As String, ParamArray hodnoty As String())
+        Using cmd = c.CreateCommand()
+            cmd.CommandText = sql
+            cmd.Parameters.AddWithValue("@oid", oid)
+            For i = 0 To hodnoty.Length - 1
+                cmd.Parameters.AddWithValue("@p" & (i + 1), hodnoty(i))
+            Next
+            Assert.Equal(1, cmd.ExecuteNonQuery())
+        End Using
+    End Sub
+
     ''' <summary>The table of the class for the environment's year (tBanka_2026).</summary>
     Private Shared Function TabulkaRoka(c As System.Data.SQLite.SQLiteConnection, trieda As String) As String
         Using cmd = c.CreateCommand()
