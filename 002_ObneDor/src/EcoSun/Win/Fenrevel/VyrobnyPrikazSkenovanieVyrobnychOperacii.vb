@@ -199,7 +199,7 @@ Public Class VyrobnyPrikazSkenovanieVyrobnychOperacii
         ' Returns the latest completed operation by sequence number, or Nothing when none is
         ' completed.
         Return (From ul As tUkolovyListok In pVyrobnyPrikaz.UkoloveListky.OfType(Of tUkolovyListok)() Order By ul.PoradoveCislo Descending
-                Select ul Where ul.Typ = eTypUkolovehoListka.SkenovanyPopriVyrabaniVRealnomCase AndAlso ul.JeUkoncenaOperacia).FirstOrDefault()
+                Select ul Where ul.Typ = eTypUkolovehoListka.Standardny AndAlso ul.JeUkoncenaOperacia).FirstOrDefault()
     End Function
 
     ''' <summary>
@@ -262,7 +262,7 @@ Public Class VyrobnyPrikazSkenovanieVyrobnychOperacii
         Dim iOperacia As tUkolovyListok = Nothing
         If iPoradoveCislo > 0 Then
             iOperacia = (From ul As tUkolovyListok In iVyrobnyPrikaz.UkoloveListky.OfType(Of tUkolovyListok)()
-                         Where ul.PoradoveCislo = iPoradoveCislo AndAlso ul.Typ = eTypUkolovehoListka.SkenovanyPopriVyrabaniVRealnomCase).FirstOrDefault()
+                         Where ul.PoradoveCislo = iPoradoveCislo AndAlso ul.Typ = eTypUkolovehoListka.Standardny).FirstOrDefault()
             ' Operations without OperaciaVN.Operacia are ignored because TextyAktualizuj reads its
             ' Nazov.
             If iOperacia Is Nothing OrElse iOperacia.OperaciaVN Is Nothing OrElse iOperacia.OperaciaVN.Operacia Is Nothing Then Exit Sub
@@ -326,7 +326,7 @@ Public Class VyrobnyPrikazSkenovanieVyrobnychOperacii
         SimpleLabelItemVyrobnyPrikaz.Text = pVyrobnyPrikaz.Cislo.ToString()
         ' n2 gives two decimals, e.g. 37.5 becomes "37.50%" with the current culture's separator.
         SimpleLabelItemStavRozpracovanosti.Text = String.Format("{0:n2}%", pVyrobnyPrikaz.StavRozpracovanosti)
-        If pVyrobnyPrikaz.Polozka?.GetMemberValue("RenviniaVC") IsNot Nothing Then
+        If Uow.AplikaciaDataEcoSun.SpolocneAppData.Renvinia AndAlso pVyrobnyPrikaz.Polozka?.GetMemberValue("RenviniaVC") IsNot Nothing Then
             SimpleLabelItemSN.Text = pVyrobnyPrikaz.Polozka.GetMemberValue("RenviniaVC").ToString()
         Else
             SimpleLabelItemSN.Text = "(sériové číslo nie je zadané)"
