@@ -12,7 +12,7 @@ Public Class VyrobaTesty
     ''' <summary>
     ''' A product with two operations in its norm (1 Rezanie, 2 Zváranie), the order type 700-00 receiving into 152-00.
     ''' "Výrobné príkazy": Nový, type and warehouse, on the items tab Nový: the product's card, 4 pieces; saved. The
-    ''' order's two operation tickets to be scanned. "Skenovanie výrobných operácií" typed by hand as the scanner types:
+    ''' order's two operation tickets made with "Vygenerovať UL". "Skenovanie výrobných operácií" typed by hand as the scanner types:
     ''' the worker's badge, the order's start (VP-n~0), operation 1 and operation 2 (VP-n~1, VP-n~2): both operations
     ''' carry the worker and a date and the order is finished. "Príjem HV", the date confirmed: the receipt from
     ''' production holds the 4 pieces and the product's stock card holds 4.
