@@ -49,7 +49,7 @@ namespace DevExpress.Xpo.Metadata
                 if (initPending == null) initPending = new List<ReflectionClassInfo>();
                 initPending.Add((ReflectionClassInfo)ci); initDepth++;
                 try { ((ReflectionClassInfo)ci).Init(); } finally { initDepth--; }
-                if (initDepth == 0) { var l = initPending; initPending = null; foreach (var c in l) c.AddMissingReferenceColumns(); }
+                if (initDepth == 0) { var l = initPending; initPending = null; foreach (var c in l) { c.TakeParentTable(); c.AddMissingReferenceColumns(); } }
                 return ci;
             }
         }
