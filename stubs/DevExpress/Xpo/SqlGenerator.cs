@@ -143,12 +143,15 @@ namespace DevExpress.Xpo.DB.Helpers
                         {
                             var args = new List<string> { Convert.ToString((f.Operands[0] as OperandValue)?.Value) };
                             args.AddRange(f.Operands.Skip(1).Select(o => Process(o)));
-                            // A registered function that formats itself (ICustomFunctionOperatorFormattable) gives its SQL
-                            // for the provider's type from its operands; the provider formats the others.
-                            var vlastna = CriteriaOperator.GetCustomFunction(args[0]) as ICustomFunctionOperatorFormattable;
-                            var sql = vlastna?.Format(formatter.GetType(), args.Skip(1).ToArray());
-                            if (!string.IsNullOrEmpty(sql)) return sql;
-                            return formatter.FormatFunction(f.OperatorType, args.ToArray());
+                            // A function the provider does not know, registered as one that formats itself
+                            // (ICustomFunctionOperatorFormattable), gives its SQL for the provider's type from its operands.
+                            try { return formatter.FormatFunction(f.OperatorType, args.ToArray()); }
+                            catch (NotSupportedException)
+                            {
+                                var sql = (CriteriaOperator.GetCustomFunction(args[0]) as ICustomFunctionOperatorFormattable)?.Format(formatter.GetType(), args.Skip(1).ToArray());
+                                if (string.IsNullOrEmpty(sql)) throw;
+                                return sql;
+                            }
                         }
                         return formatter.FormatFunction(f.OperatorType, f.Operands.Select(o => Process(o)).ToArray());
                     }
