@@ -191,7 +191,8 @@ namespace WebServers.StandIn
     /// <summary>
     /// A certificate for the given host names, made for one run with the system's openssl (the runtime here cannot
     /// make one itself). The runtime's TLS checks a server against the user's trusted roots (a folder of PEM files
-    /// named by subject hash); the certificate is put there until Dispose.
+    /// named by subject hash); the certificate is put there until Dispose. Its subject is the run's own: the tests run
+    /// side by side, and a root of the same subject put there by another run was taken for this one's (TLS refused).
     /// </summary>
     public sealed class StandInCertificate : IDisposable
     {
@@ -204,7 +205,7 @@ namespace WebServers.StandIn
             Directory.CreateDirectory(dir);
             try
             {
-                Run(dir, "req -x509 -newkey rsa:2048 -nodes -keyout k.pem -out c.pem -days 2 -subj /CN=standin.local -addext basicConstraints=critical,CA:TRUE -addext subjectAltName=" + string.Join(",", System.Linq.Enumerable.Select(hostNames, h => "DNS:" + h)));
+                Run(dir, "req -x509 -newkey rsa:2048 -nodes -keyout k.pem -out c.pem -days 2 -subj /CN=standin-" + Guid.NewGuid().ToString("N") + ".local -addext basicConstraints=critical,CA:TRUE -addext subjectAltName=" + string.Join(",", System.Linq.Enumerable.Select(hostNames, h => "DNS:" + h)));
                 Run(dir, "pkcs12 -export -out c.pfx -inkey k.pem -in c.pem -passout pass:standin -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1");
                 string hash = Run(dir, "x509 -in c.pem -noout -subject_hash").Trim();
                 Certificate = new X509Certificate2(File.ReadAllBytes(Path.Combine(dir, "c.pfx")), "standin", X509KeyStorageFlags.Exportable);
