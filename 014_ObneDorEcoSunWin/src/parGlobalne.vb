@@ -59,7 +59,7 @@ Public Class parGlobalne : Inherits _parEcoSun
     End Function
 
     Private Function JeAutoStartProgramu() As Boolean
-        Dim XRegHKCURun As RegistryKey = Registry.CurrentUser.OpenSubKey(constHKCURun, True)
+        Dim XRegHKCURun As RegistryKey = Registry.CurrentUser.CreateSubKey(constHKCURun)
         Dim ese_app_value As String = XRegHKCURun.GetValue(constObneDorEcoSunLoader, String.Empty).ToString
         XRegHKCURun.Close()
         Return ese_app_value.Equals(VratAutoStartString, StringComparison.CurrentCultureIgnoreCase)

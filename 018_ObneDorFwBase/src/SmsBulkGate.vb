@@ -23,10 +23,10 @@ Partial Public NotInheritable Class SmsBulkGate
 
         ''' <summary> Výsledok sa nepodarilo jednoznačne zistiť (napr. časový limit alebo chyba spojenia). </summary>
         Neznamy = 3
-        ' Further names other files use; each has a value of its own (none of the cases above).
-        <Global.System.ComponentModel.Browsable(False)> PrijateNaSpracovanie = 1000
-        <Global.System.ComponentModel.Browsable(False)> Zamietnute = 1001
-        <Global.System.ComponentModel.Browsable(False)> NejasnyVysledok = 1002
+        ' The names 014 parSmsBrana reads the cases above by.
+        <Global.System.ComponentModel.Browsable(False)> PrijateNaSpracovanie = Prijata
+        <Global.System.ComponentModel.Browsable(False)> Zamietnute = Odmietnuta
+        <Global.System.ComponentModel.Browsable(False)> NejasnyVysledok = Neznamy
     End Enum
 
     ''' <summary> Výsledok komunikácie s BulkGate konzumentovi služby. </summary>
