@@ -61,6 +61,12 @@ Public Class bPanelData
     Public Overridable Sub OnPanelVisibleChanged(ByVal panel As bPanelData)
     End Sub
 
+    ''' <summary>A child panel shown or hidden (its tab picked) tells itself, so its parent binds the visible children anew.</summary>
+    Protected Overrides Sub OnVisibleChanged(e As EventArgs)
+        MyBase.OnVisibleChanged(e)
+        If ParentPanel IsNot Nothing Then OnPanelVisibleChanged(Me)
+    End Sub
+
     ''' <summary>Asks the handlers whether an edit form may open; True when one stops it.</summary>
     Protected Function RaisePredEditForm(lEditMod As EditMod) As Boolean
         Dim nespusti As Boolean = False
