@@ -699,7 +699,9 @@ namespace DevExpress.Xpo
                         CriteriaOperator cond = new BinaryOperator(new QueryOperand(key.MappingField, null), new ParameterValue { Value = key.GetStoreValue(o) }, BinaryOperatorType.Equal);
                         if (ci.OptimisticLockField != null)
                         {
-                            var cur = (int?)ci.OptimisticLockField.GetValue(o);
+                            // as XPO's OptimisticLockFieldInDataLayer: the version read from the database, which code setting the
+                            // member (XPObjectObneDor.VynulujVsetkyProperty, recycling a row) does not change
+                            var cur = (int?)(pb?.storedValues != null && pb.storedValues.TryGetValue(ci.OptimisticLockField.Name, out var ulozena) ? ulozena : ci.OptimisticLockField.GetValue(o));
                             var nv = (cur ?? 0) + 1;
                             upd.Operands.Add(new QueryOperand("OptimisticLockField", null, DBColumnType.Int32)); upd.Parameters.Add(new ParameterValue { Value = nv });
                             if (LockingOption == LockingOption.Optimistic && !members.All(m => m.IsOptimisticLockIgnored))
@@ -746,7 +748,7 @@ namespace DevExpress.Xpo
                 foreach (var t in lockUpdates)
                 {
                     var ci = GetClassInfo(t.Item1); var pb = t.Item1 as PersistentBase;
-                    pb?.SetLoading(true); try { ci.OptimisticLockField.SetValue(t.Item1, t.Item2); } finally { pb?.SetLoading(false); }
+                    pb?.SetLoading(true); try { ci.OptimisticLockField.SetValue(t.Item1, t.Item2); pb?.RememberStored(ci.OptimisticLockField, t.Item2); } finally { pb?.SetLoading(false); }
                 }
                 toSave.Clear(); toDelete.Clear();
                 foreach (var t in pendingStored) t.Item1.RememberStored(t.Item2, t.Item3);
