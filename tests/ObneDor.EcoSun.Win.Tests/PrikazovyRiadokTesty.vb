@@ -140,41 +140,7 @@ Public Class PrikazovyRiadokTesty
         server.Book(ucet, 10D, dnes.AddDays(-9), "Starý príjem", "SK0000000000000000000000", "pred posledným načítaním", "/VS1")
 
         Using proxy As New LoopbackProxy(server)
-            Dim config = Path.Combine(p.Adresar, "ObneDor.EcoSun.exe.config")
-            Dim xml = XDocument.Load(config)
-            Dim nastavenia = xml.Root.Element("appSettings")
-            If nastavenia Is Nothing Then
-                nastavenia = New XElement("appSettings")
-                xml.Root.Element("startup").AddAfterSelf(nastavenia)
-            End If
-            nastavenia.Add(New XElement("add", New XAttribute("key", "ApiTatrabanka.Url"), New XAttribute("value", $"http://127.0.0.1:{proxy.Port}/premium")))
-            xml.Save(config)
-
-            Dim sifra = Function(t As Type, vlastnost As String, hodnota As String) CType(t.GetProperty(vlastnost).GetCustomAttributes(GetType(ValueConverterAttribute), True).Cast(Of ValueConverterAttribute)().Single().Converter.ConvertToStorageType(hodnota), Byte())
-            Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(p.Adresar, "EcosunDB.db"))
-                c.Open()
-                Dim tBanky = TabulkaRoka(c, "tBanka")
-                Using cmd = c.CreateCommand()
-                    cmd.CommandText = $"INSERT INTO ""{tBanky}"" (Oid, CisloBanky, Nazov, BankaIBAN, Devizova, APITB_PlatnyPristup, APITB_AccountId, APITB_DatumPoslednehoNacitania, OptimisticLockField) " &
-                        "VALUES (@oid, '7', 'Tatra banka', 'SK31 1100 0000 0026 1234 5678', 0, 1, @ucet, @od, 0)"
-                    cmd.Parameters.AddWithValue("@oid", bankaOid)
-                    cmd.Parameters.AddWithValue("@ucet", sifra(GetType(tBanka), NameOf(tBanka.APITB_AccountId), ucet))
-                    cmd.Parameters.AddWithValue("@od", dnes.AddDays(-3).ToString("yyyy-MM-dd HH:mm:ss"))
-                    cmd.ExecuteNonQuery()
-                End Using
-                ' The settings record exists once a start has read it (the program keeps one); else it is made here.
-                Using cmd = c.CreateCommand()
-                    cmd.CommandText = "UPDATE tNastaveniaPuGlobal SET APITB_AccessToken = @at, APITB_DatumPlatnostiAT = @doAT, APITB_DatumPlatnostiRT = @doRT"
-                    cmd.Parameters.AddWithValue("@at", sifra(GetType(tNastaveniaPuGlobal), NameOf(tNastaveniaPuGlobal.APITB_AccessToken), "at-7f3c"))
-                    cmd.Parameters.AddWithValue("@doAT", dnes.AddDays(180).ToString("yyyy-MM-dd HH:mm:ss"))
-                    cmd.Parameters.AddWithValue("@doRT", dnes.AddDays(365).ToString("yyyy-MM-dd HH:mm:ss"))
-                    If cmd.ExecuteNonQuery() = 0 Then
-                        cmd.CommandText = "INSERT INTO tNastaveniaPuGlobal (Oid, APITB_AccessToken, APITB_DatumPlatnostiAT, APITB_DatumPlatnostiRT, OptimisticLockField) VALUES (@oid, @at, @doAT, @doRT, 0)"
-                        cmd.Parameters.AddWithValue("@oid", Guid.NewGuid().ToString())
-                        cmd.ExecuteNonQuery()
-                    End If
-                End Using
-            End Using
+            ApiTatrabanky($"http://127.0.0.1:{proxy.Port}/premium", bankaOid, "7", ucet, "at-7f3c")
 
             Using proces = p.Spusti("-APITBvypis:ObneDor 7 true false")
                 Dim skoncil = proces.WaitForExit(420000)
@@ -200,6 +166,91 @@ Public Class PrikazovyRiadokTesty
                 End Using
                 Assert.Equal({$"{prijem}|1234.5|Odberateľ a.s.|SK8975000000000012345671|2026017|11|0308|Faktúra 2026017|1",
                               $"{platba}|-89.9|Dodávateľ s.r.o.|SK6807200002891987426353|555|||Nájom december|1"}, riadky.ToArray())
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The bank statement job when the bank's server does not answer (ApiTatrabanka.Url at a closed port of this
+    ''' machine): the statement's request fails, its error goes to the function log and the run ends with 5.
+    ''' </summary>
+    <Fact>
+    Public Sub VypisBanky_ServerBankyNedostupnyKod5()
+        Dim volny As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        volny.Start()
+        Dim port = CType(volny.LocalEndpoint, Net.IPEndPoint).Port
+        volny.Stop()
+        ApiTatrabanky($"http://127.0.0.1:{port}/premium", Guid.NewGuid().ToString(), "8", "ucet-8", "at-8")
+        Assert.Equal(5, Kod("-APITBvypis:ObneDor 8 false false"))
+        Assert.Contains(" zlyhalo: ", File.ReadAllText(Path.Combine(p.Adresar, "Log", "ApiTatrabanky_BV_CommandLine.log")))
+    End Sub
+
+    ''' <summary>Runs the program with the arguments to its end (at most 7 minutes) and gives its exit code.</summary>
+    Private Function Kod(argumenty As String) As Integer
+        Using proces = p.Spusti(argumenty)
+            Dim skoncil = proces.WaitForExit(420000)
+            If Not skoncil Then Program.Ukonci(proces)
+            Assert.True(skoncil, argumenty & ": the run did not end")
+            Return proces.ExitCode
+        End Using
+    End Function
+
+    ''' <summary>Runs the program to its end with the process's web proxy at a loopback proxy for the stand-ins; its exit code.</summary>
+    Private Function KodCezProxy(argumenty As String, ParamArray servery As IHttpHost()) As Integer
+        Using proxy As New LoopbackProxy(servery)
+            Dim povodny = {Environment.GetEnvironmentVariable("https_proxy"), Environment.GetEnvironmentVariable("http_proxy")}
+            Environment.SetEnvironmentVariable("https_proxy", proxy.Address.ToString())
+            Environment.SetEnvironmentVariable("http_proxy", proxy.Address.ToString())
+            Try
+                Return Kod(argumenty)
+            Finally
+                Environment.SetEnvironmentVariable("https_proxy", povodny(0))
+                Environment.SetEnvironmentVariable("http_proxy", povodny(1))
+            End Try
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' The bank's API as the settings window leaves it: the address in the program's setting ApiTatrabanka.Url, a bank
+    ''' account (number cislo) linked to the API account ucet, loaded last three days ago, and the access token in the
+    ''' accounting settings (both stored through the program's own encryption converter).
+    ''' </summary>
+    Private Sub ApiTatrabanky(url As String, bankaOid As String, cislo As String, ucet As String, token As String)
+        Dim config = Path.Combine(p.Adresar, "ObneDor.EcoSun.exe.config")
+        Dim xml = XDocument.Load(config)
+        Dim nastavenia = xml.Root.Element("appSettings")
+        If nastavenia Is Nothing Then
+            nastavenia = New XElement("appSettings")
+            xml.Root.Element("startup").AddAfterSelf(nastavenia)
+        End If
+        nastavenia.Elements("add").Where(Function(e) CStr(e.Attribute("key")) = "ApiTatrabanka.Url").Remove()
+        nastavenia.Add(New XElement("add", New XAttribute("key", "ApiTatrabanka.Url"), New XAttribute("value", url)))
+        xml.Save(config)
+
+        Dim sifra = Function(t As Type, vlastnost As String, hodnota As String) CType(t.GetProperty(vlastnost).GetCustomAttributes(GetType(ValueConverterAttribute), True).Cast(Of ValueConverterAttribute)().Single().Converter.ConvertToStorageType(hodnota), Byte())
+        Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(p.Adresar, "EcosunDB.db"))
+            c.Open()
+            Dim tBanky = TabulkaRoka(c, "tBanka")
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = $"INSERT INTO ""{tBanky}"" (Oid, CisloBanky, Nazov, BankaIBAN, Devizova, APITB_PlatnyPristup, APITB_AccountId, APITB_DatumPoslednehoNacitania, OptimisticLockField) " &
+                    "VALUES (@oid, @cislo, 'Tatra banka', 'SK31 1100 0000 0026 1234 5678', 0, 1, @ucet, @od, 0)"
+                cmd.Parameters.AddWithValue("@oid", bankaOid)
+                cmd.Parameters.AddWithValue("@cislo", cislo)
+                cmd.Parameters.AddWithValue("@ucet", sifra(GetType(tBanka), NameOf(tBanka.APITB_AccountId), ucet))
+                cmd.Parameters.AddWithValue("@od", DateTime.Today.AddDays(-3).ToString("yyyy-MM-dd HH:mm:ss"))
+                cmd.ExecuteNonQuery()
+            End Using
+            ' The settings record exists once a start has read it (the program keeps one); else it is made here.
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = "UPDATE tNastaveniaPuGlobal SET APITB_AccessToken = @at, APITB_DatumPlatnostiAT = @doAT, APITB_DatumPlatnostiRT = @doRT"
+                cmd.Parameters.AddWithValue("@at", sifra(GetType(tNastaveniaPuGlobal), NameOf(tNastaveniaPuGlobal.APITB_AccessToken), token))
+                cmd.Parameters.AddWithValue("@doAT", DateTime.Today.AddDays(180).ToString("yyyy-MM-dd HH:mm:ss"))
+                cmd.Parameters.AddWithValue("@doRT", DateTime.Today.AddDays(365).ToString("yyyy-MM-dd HH:mm:ss"))
+                If cmd.ExecuteNonQuery() = 0 Then
+                    cmd.CommandText = "INSERT INTO tNastaveniaPuGlobal (Oid, APITB_AccessToken, APITB_DatumPlatnostiAT, APITB_DatumPlatnostiRT, OptimisticLockField) VALUES (@oid, @at, @doAT, @doRT, 0)"
+                    cmd.Parameters.AddWithValue("@oid", Guid.NewGuid().ToString())
+                    cmd.ExecuteNonQuery()
+                End If
             End Using
         End Using
     End Sub
@@ -292,22 +343,7 @@ Public Class PrikazovyRiadokTesty
             End Using
         End Using
 
-        Using proxy As New LoopbackProxy(sapi)
-            Dim povodny = {Environment.GetEnvironmentVariable("https_proxy"), Environment.GetEnvironmentVariable("http_proxy")}
-            Environment.SetEnvironmentVariable("https_proxy", proxy.Address.ToString())
-            Environment.SetEnvironmentVariable("http_proxy", proxy.Address.ToString())
-            Try
-                Using proces = p.Spusti("-rSpustiPrijatieEFaktur -dp=""ObneDor""")
-                    Dim skoncil = proces.WaitForExit(420000)
-                    If Not skoncil Then Program.Ukonci(proces)
-                    Assert.True(skoncil, "the e-invoice receipt run did not end")
-                    Assert.Equal(0, proces.ExitCode)
-                End Using
-            Finally
-                Environment.SetEnvironmentVariable("https_proxy", povodny(0))
-                Environment.SetEnvironmentVariable("http_proxy", povodny(1))
-            End Try
-        End Using
+        Assert.Equal(0, KodCezProxy("-rSpustiPrijatieEFaktur -dp=""ObneDor""", sapi))
         Assert.Equal("ACKNOWLEDGED", CStr(sapi.Received(id)("status")))
 
         Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(p.Adresar, "EcosunDB.db"))
@@ -318,6 +354,67 @@ Public Class PrikazovyRiadokTesty
                 Using r = cmd.ExecuteReader()
                     Assert.True(r.Read(), "no received e-invoice stored")
                     Assert.Equal("101|2026000117|Dodávateľ s.r.o.|2021111111|123|1", String.Join("|", Enumerable.Range(0, r.FieldCount).Select(Function(i) If(r.IsDBNull(i), "", Convert.ToString(r.GetValue(i), Globalization.CultureInfo.InvariantCulture)))))
+                End Using
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The sending of e-invoices as the scheduled task runs it (014 parEFaktura: -rSpustiOdosielanieEFaktur
+    ''' -dp="&lt;environment&gt;"), with the automatic sending of invoices on (the last 3 days): today's issued invoice marked
+    ''' for sending (Odoslať - určené používateľom), as its editor saves it, is converted to Peppol BIS 3 and validated
+    ''' before it goes to the access point. The validation's structure layer needs the UBL 2.1 schemas and the CEN/Peppol
+    ''' Schematron that 041 embeds, which are not in the source: here the validation refuses the invoice, the run records
+    ''' its e-invoice in the state Chyba validácie pred odosielaním with the validation's message as its event, sends
+    ''' nothing to the access point and ends with 1.
+    ''' </summary>
+    <Fact>
+    Public Sub OdosielanieEFaktur_BezSchemValidacieZapiseOdmietnutieKod1()
+        Dim sapi As New SapiServer()
+        sapi.AddClient("ecosun-demo", "demo-tajomstvo")
+        sapi.AddParticipant("0245:2020202020")
+        Dim fa = Guid.NewGuid().ToString()
+        Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(p.Adresar, "EcosunDB.db"))
+            c.Open()
+            VlastnaOrganizacia(c)
+            Dim adresa = Guid.NewGuid().ToString()
+            Dim odberatel = Guid.NewGuid().ToString()
+            Dim ucet = Guid.NewGuid().ToString()
+            Dim mj = Guid.NewGuid().ToString()
+            Vloz(c, "INSERT INTO tAdresa (Oid, Ulica, Mesto, PSC, Stat, OptimisticLockField) VALUES (@oid, 'Dlhá 3', 'Bratislava', '81101', (SELECT Oid FROM tStat WHERE Skratka2 = 'SK' LIMIT 1), 0)", adresa)
+            Vloz(c, "INSERT INTO tOrganizacia (Oid, Nazov, ICO, DIC, ICDPH, FakturacnaAdresa, ObjectType, OptimisticLockField) VALUES (@oid, 'Stavby Horal s.r.o.', '35757442', '2020202020', 'SK2020202020', @p1, (SELECT OID FROM XPObjectType WHERE TypeName = 'ObneDor.EcoSun.Data.tOrganizacia'), 0)", odberatel, adresa)
+            Vloz(c, "INSERT INTO tBankovyUcet (Oid, IBAN, Swift, OptimisticLockField) VALUES (@oid, 'SK3112000000198742637541', 'TATRSKBX', 0)", ucet)
+            Vloz(c, "INSERT INTO tMJ (Oid, Kod, Nazov, OptimisticLockField) VALUES (@oid, 'hod', 'hodina', 0)", mj)
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = "INSERT OR IGNORE INTO XPObjectType (TypeName, AssemblyName) VALUES ('ObneDor.EcoSun.Data.tDokladVE', 'ObneDor.EcoSun.Data');" &
+                    "UPDATE tNastaveniaOasisGlobal SET Efaktura = 1, eFakturyOdosielat = 1, eFakturaAutoOdosielanieFaktury = 1, eFakturaAutoOdosielaniePocetDni = 3, eFakturaDemo = 1, eFakturaDemoClientID = 'ecosun-demo', eFakturaDemoClientSecret = 'demo-tajomstvo'"
+                cmd.ExecuteNonQuery()
+            End Using
+            ' The invoice as its editor's Sumcen leaves it: 2 h at 100.00 EUR at 23 % (VT05: output VAT at home) and its VAT line.
+            Dim dnes = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss")
+            Vloz(c, $"INSERT INTO ""{TabulkaRoka(c, "tDokladFS")}"" (Oid, Typ, Tpoh, FA, CisloFa, VS, DatumV, DatumDanPln, DatumSplatnosti, Organizacia, OrganizaciaNazov, FakturacnaAdresa, ICDPH, VlastnyBU, Mena, " &
+                "Zaklad, ZakladZakladna, Dph, DphZakladna, Celkom, CelkomZakladna, eFakturaPovinnostOdoslat, ObjectType, OptimisticLockField) " &
+                $"VALUES (@oid, (SELECT Oid FROM ""{TabulkaRoka(c, "tDokladTyp")}"" WHERE Kod = '200-00'), 200, 1, 2026000017, '2026000017', @p1, @p1, @p2, @p3, 'Stavby Horal s.r.o.', @p4, 'SK2020202020', @p5, " &
+                "(SELECT Oid FROM tMena WHERE KodMeny = 'EUR'), 200, 200, 46, 46, 246, 246, 3, (SELECT OID FROM XPObjectType WHERE TypeName = 'ObneDor.EcoSun.Data.tDokladVE'), 0)",
+                fa, dnes, DateTime.Today.AddDays(14).ToString("yyyy-MM-dd HH:mm:ss"), odberatel, adresa, ucet)
+            Vloz(c, $"INSERT INTO ""{TabulkaRoka(c, "tPolFS")}"" (Oid, DokladFS, Nazov, Vydaj, CenaBezDph, CenaDph, DphSadzba, DphPlnenie, MJ, OptimisticLockField) " &
+                "VALUES (@oid, @p1, 'Murárske práce', 2, 100, 123, (SELECT Oid FROM tDphSadzba WHERE Percento = 23), (SELECT Oid FROM tDphPlnenie WHERE Kod = 'VT05'), @p2, 0)", Guid.NewGuid().ToString(), fa, mj)
+            Vloz(c, $"INSERT INTO ""{TabulkaRoka(c, "tDph")}"" (Oid, DokladFS, DphSadzba, DphPlnenie, Zaklad, Dph, Celkom, DatumDanPln, OptimisticLockField) " &
+                "VALUES (@oid, @p1, (SELECT Oid FROM tDphSadzba WHERE Percento = 23), (SELECT Oid FROM tDphPlnenie WHERE Kod = 'VT05'), 200, 46, 246, @p2, 0)", Guid.NewGuid().ToString(), fa, dnes)
+        End Using
+
+        Assert.Equal(1, KodCezProxy("-rSpustiOdosielanieEFaktur -dp=""ObneDor""", sapi))
+        Assert.Empty(sapi.Requests)
+        Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(p.Adresar, "EcosunDB.db"))
+            c.Open()
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = $"SELECT o.Stav, o.CisloDokladu, u.ErrorMessage FROM ""{TabulkaRoka(c, "tDokladFS")}"" d JOIN ""{TabulkaRoka(c, "tEfakturaOdoslana")}"" o ON o.Oid = d.eFakturaOdoslanie " &
+                    $"JOIN ""{TabulkaRoka(c, "tEfakturaUdalost")}"" u ON u.EfakturaUdalostOdoslana = o.Oid WHERE d.Oid = @fa"
+                cmd.Parameters.AddWithValue("@fa", fa)
+                Using r = cmd.ExecuteReader()
+                    Assert.True(r.Read(), "no e-invoice record with its event")
+                    Assert.Equal("200|2026000017", r.GetInt32(0) & "|" & r.GetString(1))
+                    Assert.StartsWith("[PEPPOL][ERROR] Chýba vložený Peppol validačný resource: .UBL-Invoice-2.1.xsd", r.GetString(2))
                 End Using
             End Using
         End Using
