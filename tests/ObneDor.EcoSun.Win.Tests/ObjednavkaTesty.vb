@@ -137,6 +137,9 @@ Public Class ObjednavkaTesty
                 Assert.Equal(polObjOid, riadok.PolozkaOPF)
                 Assert.Equal(1, faktura.Objednavky.Count)
                 Assert.Equal(faktura.Oid, Assert.Single(obj.DokladyFS.Cast(Of tDokladOPF2FS)()).DokladFS.Oid)
+                ' The order line is delivered by the invoice's 5 pieces, and the order is closed ("V").
+                Assert.Equal(5D, uow.GetObjectByKey(Of tPolOPF)(polObjOid).Dodane)
+                Assert.Equal("V", obj.Vybavena)
             End Using
         End Using
     End Sub

@@ -96,6 +96,7 @@ namespace DevExpress.Xpo
                 if (m != null && m.IsAssociation) session?.OnReferenceChanged(this, m, oldValue, newValue);
                 if (session != null && m != null && (m.IsPersistent || m.IsAssociation)) session.OnObjectChanged(this);
             }
+            else session?.OnObjectChanged(this); // OnChanged() with no member marks the object modified, as in XPO
             Changed?.Invoke(this, new ObjectChangeEventArgs(session, this, ObjectChangeReason.PropertyChanged, propertyName, oldValue, newValue));
             PropertyChanged?.Invoke(this, new PropertyChangedEventArgs(propertyName));
         }

@@ -171,7 +171,7 @@ namespace DevExpress.Xpo
         readonly List<object> toSave = new List<object>();
         readonly List<object> toDelete = new List<object>();
         internal int loadingDepth;
-        bool inTransaction, committing, preparingSave;
+        bool inTransaction, committing, preparingSave, notifyingSaved;
         bool commitAgain; // a commit asked for from OnSaved of the flush under way (the asset card's depreciation plan)
         IDisposable[] disposeOnDisconnect;
         IDataLayer dataLayer; IObjectLayer objectLayer;
@@ -251,7 +251,7 @@ namespace DevExpress.Xpo
         }
         internal void OnObjectChanged(PersistentBase obj)
         {
-            if ((InTransaction || this is UnitOfWork) && !obj.IsDeleted && !toSave.Contains(obj) && (!committing || preparingSave)) toSave.Add(obj);
+            if ((InTransaction || this is UnitOfWork) && !obj.IsDeleted && !toSave.Contains(obj) && (!committing || preparingSave || notifyingSaved)) toSave.Add(obj);
             ObjectChanged?.Invoke(this, new ObjectChangeEventArgs(this, obj, ObjectChangeReason.PropertyChanged, null, null, null));
         }
         internal void OnReferenceChanged(PersistentBase obj, XPMemberInfo member, object oldOwner, object newOwner)
@@ -693,13 +693,15 @@ namespace DevExpress.Xpo
                     {
                         var members = GetPropertiesListForUpdateInsert(o, true, false).Where(m => !m.IsKey && m != ci.OptimisticLockField && m.IsPersistent).ToList();
                         if (pb != null && !TrackAllMembers) members = members.Where(pb.ChangedSinceStored).ToList();
-                        if (members.Count == 0) continue;
+                        // an object marked modified with no member changed is still saved: XPO calls its OnSaved
+                        if (members.Count == 0) { saved.Add(o); if (pb != null) pb.isSaving = false; continue; }
                         var upd = new UpdateStatement(ci.Table, "N0");
                         foreach (var m in members) AddSet(upd, m, o);
                         CriteriaOperator cond = new BinaryOperator(new QueryOperand(key.MappingField, null), new ParameterValue { Value = key.GetStoreValue(o) }, BinaryOperatorType.Equal);
                         if (ci.OptimisticLockField != null)
                         {
-                            var cur = (int?)ci.OptimisticLockField.GetValue(o);
+                            // as XPO (OptimisticLockFieldInDataLayer), the lock compared is the one last read or written, not the member's value
+                            var cur = pb?.storedValues != null && pb.storedValues.TryGetValue(ci.OptimisticLockField.Name, out var sl) ? (int?)sl : (int?)ci.OptimisticLockField.GetValue(o);
                             var nv = (cur ?? 0) + 1;
                             upd.Operands.Add(new QueryOperand("OptimisticLockField", null, DBColumnType.Int32)); upd.Parameters.Add(new ParameterValue { Value = nv });
                             if (LockingOption == LockingOption.Optimistic && !members.All(m => m.IsOptimisticLockIgnored))
@@ -746,7 +748,7 @@ namespace DevExpress.Xpo
                 foreach (var t in lockUpdates)
                 {
                     var ci = GetClassInfo(t.Item1); var pb = t.Item1 as PersistentBase;
-                    pb?.SetLoading(true); try { ci.OptimisticLockField.SetValue(t.Item1, t.Item2); } finally { pb?.SetLoading(false); }
+                    pb?.SetLoading(true); try { ci.OptimisticLockField.SetValue(t.Item1, t.Item2); pb?.RememberStored(ci.OptimisticLockField, t.Item2); } finally { pb?.SetLoading(false); }
                 }
                 toSave.Clear(); toDelete.Clear();
                 foreach (var t in pendingStored) t.Item1.RememberStored(t.Item2, t.Item3);
@@ -757,7 +759,10 @@ namespace DevExpress.Xpo
                     if (pb != null) { pb.isNew = false; pb.isSaving = false; pb.modifiedOld.Clear(); }
                     identityMap[MapKey(GetClassInfo(o), GetKeyValue(o))] = o;
                 }
+                // what OnSaved changes is registered for the next commit (one OnSaved asks for: commitAgain)
+                notifyingSaved = true;
                 foreach (var o in saved) { if (!IsObjectMarkedDeleted(o)) (o as IXPObject)?.OnSaved(); OnObjectSaved(new ObjectManipulationEventArgs(this, o)); }
+                notifyingSaved = false;
                 foreach (var o in deleted)
                 {
                     if (GetClassInfo(o).GCRecordField == null) identityMap.Remove(MapKey(GetClassInfo(o), GetKeyValue(o)));
@@ -768,7 +773,7 @@ namespace DevExpress.Xpo
             }
             catch (Exception e)
             {
-                preparingSave = false;
+                preparingSave = notifyingSaved = false;
                 foreach (var o in toSave) if (o is PersistentBase pb) pb.isSaving = false;
                 var a = new SessionOperationFailEventArgs(e); FailedFlushChanges?.Invoke(this, a);
                 if (!a.Handled) throw;
