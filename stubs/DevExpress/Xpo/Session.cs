@@ -171,7 +171,7 @@ namespace DevExpress.Xpo
         readonly List<object> toSave = new List<object>();
         readonly List<object> toDelete = new List<object>();
         internal int loadingDepth;
-        bool inTransaction, committing, preparingSave;
+        bool inTransaction, committing, preparingSave, notifyingSaved;
         bool commitAgain; // a commit asked for from OnSaved of the flush under way (the asset card's depreciation plan)
         IDisposable[] disposeOnDisconnect;
         IDataLayer dataLayer; IObjectLayer objectLayer;
@@ -251,7 +251,7 @@ namespace DevExpress.Xpo
         }
         internal void OnObjectChanged(PersistentBase obj)
         {
-            if ((InTransaction || this is UnitOfWork) && !obj.IsDeleted && !toSave.Contains(obj) && (!committing || preparingSave)) toSave.Add(obj);
+            if ((InTransaction || this is UnitOfWork) && !obj.IsDeleted && !toSave.Contains(obj) && (!committing || preparingSave || notifyingSaved)) toSave.Add(obj);
             ObjectChanged?.Invoke(this, new ObjectChangeEventArgs(this, obj, ObjectChangeReason.PropertyChanged, null, null, null));
         }
         internal void OnReferenceChanged(PersistentBase obj, XPMemberInfo member, object oldOwner, object newOwner)
@@ -693,7 +693,8 @@ namespace DevExpress.Xpo
                     {
                         var members = GetPropertiesListForUpdateInsert(o, true, false).Where(m => !m.IsKey && m != ci.OptimisticLockField && m.IsPersistent).ToList();
                         if (pb != null && !TrackAllMembers) members = members.Where(pb.ChangedSinceStored).ToList();
-                        if (members.Count == 0) continue;
+                        // an object marked modified with no member changed is still saved: XPO calls its OnSaved
+                        if (members.Count == 0) { saved.Add(o); if (pb != null) pb.isSaving = false; continue; }
                         var upd = new UpdateStatement(ci.Table, "N0");
                         foreach (var m in members) AddSet(upd, m, o);
                         CriteriaOperator cond = new BinaryOperator(new QueryOperand(key.MappingField, null), new ParameterValue { Value = key.GetStoreValue(o) }, BinaryOperatorType.Equal);
@@ -759,7 +760,10 @@ namespace DevExpress.Xpo
                     if (pb != null) { pb.isNew = false; pb.isSaving = false; pb.modifiedOld.Clear(); }
                     identityMap[MapKey(GetClassInfo(o), GetKeyValue(o))] = o;
                 }
+                // what OnSaved changes is registered for the next commit (one OnSaved asks for: commitAgain)
+                notifyingSaved = true;
                 foreach (var o in saved) { if (!IsObjectMarkedDeleted(o)) (o as IXPObject)?.OnSaved(); OnObjectSaved(new ObjectManipulationEventArgs(this, o)); }
+                notifyingSaved = false;
                 foreach (var o in deleted)
                 {
                     if (GetClassInfo(o).GCRecordField == null) identityMap.Remove(MapKey(GetClassInfo(o), GetKeyValue(o)));
@@ -770,7 +774,7 @@ namespace DevExpress.Xpo
             }
             catch (Exception e)
             {
-                preparingSave = false;
+                preparingSave = notifyingSaved = false;
                 foreach (var o in toSave) if (o is PersistentBase pb) pb.isSaving = false;
                 var a = new SessionOperationFailEventArgs(e); FailedFlushChanges?.Invoke(this, a);
                 if (!a.Handled) throw;
