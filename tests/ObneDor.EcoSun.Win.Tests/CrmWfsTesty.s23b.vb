@@ -67,7 +67,8 @@ Public Class CrmWfsTesty
                             CrmOknaTesty.Cakaj(Function() If(zacate AndAlso Not Application.OpenForms.OfType(Of EditWfs)().Any(Function(x) x.Visible), "zatvorene", Nothing))
                         End Using
                         grid.Close()
-                        ' The second user logs in and approves his step.
+                        ' The second user logs in and approves his step (the administrator is back before the window closes: only a real log-in makes Settings\jnovak).
+                        Dim admin = s.AppData.AktualnyUzivatel
                         s.AppData.AktualnyUzivatel = DataSpolFun.UzivatelByOid(uzivatelOid, s.AppData)
                         s.AppData.NacitajOpravnenieAktualnehoUzivatela(True)
                         s.AppData.Nastavenia.Uzivatel.CrmNovyVzhladMenu = False
@@ -88,6 +89,7 @@ Public Class CrmWfsTesty
                             End Sub)
                             panel.BarManagerGrid.Items.First(Function(i) i.Name = "BarButtonItemDiagram").PerformClick()
                         End Using
+                        s.AppData.AktualnyUzivatel = admin
                     End Sub)
             End Using
             Assert.Equal(1, riadkov)

@@ -171,7 +171,7 @@ namespace DevExpress.Xpo
         readonly List<object> toSave = new List<object>();
         readonly List<object> toDelete = new List<object>();
         internal int loadingDepth;
-        bool inTransaction, committing, preparingSave;
+        bool inTransaction, committing, preparingSave, stored; // stored: the flush's rows are written, OnSaved runs (an object it changes is to save, as in XPO)
         bool commitAgain; // a commit asked for from OnSaved of the flush under way (the asset card's depreciation plan)
         IDisposable[] disposeOnDisconnect;
         IDataLayer dataLayer; IObjectLayer objectLayer;
@@ -251,7 +251,7 @@ namespace DevExpress.Xpo
         }
         internal void OnObjectChanged(PersistentBase obj)
         {
-            if ((InTransaction || this is UnitOfWork) && !obj.IsDeleted && !toSave.Contains(obj) && (!committing || preparingSave)) toSave.Add(obj);
+            if ((InTransaction || this is UnitOfWork) && !obj.IsDeleted && !toSave.Contains(obj) && (!committing || preparingSave || stored)) toSave.Add(obj);
             ObjectChanged?.Invoke(this, new ObjectChangeEventArgs(this, obj, ObjectChangeReason.PropertyChanged, null, null, null));
         }
         internal void OnReferenceChanged(PersistentBase obj, XPMemberInfo member, object oldOwner, object newOwner)
@@ -748,7 +748,7 @@ namespace DevExpress.Xpo
                     var ci = GetClassInfo(t.Item1); var pb = t.Item1 as PersistentBase;
                     pb?.SetLoading(true); try { ci.OptimisticLockField.SetValue(t.Item1, t.Item2); } finally { pb?.SetLoading(false); }
                 }
-                toSave.Clear(); toDelete.Clear();
+                toSave.Clear(); toDelete.Clear(); stored = true;
                 foreach (var t in pendingStored) t.Item1.RememberStored(t.Item2, t.Item3);
                 foreach (var o in saved)
                 {
@@ -773,7 +773,7 @@ namespace DevExpress.Xpo
                 var a = new SessionOperationFailEventArgs(e); FailedFlushChanges?.Invoke(this, a);
                 if (!a.Handled) throw;
             }
-            finally { committing = false; }
+            finally { committing = false; stored = false; }
             // what OnSaved made and committed is stored once the flush under way is done
             if (commitAgain && (toSave.Count > 0 || toDelete.Count > 0)) FlushChanges();
         }
