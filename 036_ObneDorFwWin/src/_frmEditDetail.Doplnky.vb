@@ -60,12 +60,14 @@ Partial Public Class _frmEditDetail
     ''' <summary>When True, only the edited record is validated before a save, not the other records the form changed.</summary>
     Public Property ValidujLenKonkretnyZaznam As Boolean
 
-    ''' <summary>Validates before a save: the edited record, and when Tabulky are given (unless ValidujLenKonkretnyZaznam)
-    ''' also the other records of those classes that the form's unit of work is to store. False stops the save.</summary>
+    ''' <summary>Validates before a save: the edited record and, unless ValidujLenKonkretnyZaznam, the other records of
+    ''' the classes Tabulky (by default the edited record's class: a document's other lines) that the form's unit of
+    ''' work is to store. False stops the save.</summary>
     Protected Overridable Function ValidaciaDat(Optional ByVal Tabulky As Type() = Nothing) As Boolean
         If _objekt Is Nothing OrElse NerobValidaciu Then Return True
         If Not ValidaciaEditObjektu(_objekt) Then Return False
-        If Tabulky Is Nothing OrElse ValidujLenKonkretnyZaznam OrElse _uow Is Nothing Then Return True
+        If ValidujLenKonkretnyZaznam OrElse _uow Is Nothing Then Return True
+        If Tabulky Is Nothing Then Tabulky = {_objekt.GetType()}
         For Each o In _uow.GetObjectsToSave()
             Dim zaznam = TryCast(o, XPObjectObneDor)
             If zaznam Is Nothing OrElse zaznam Is _objekt OrElse zaznam.IsDeleted Then Continue For

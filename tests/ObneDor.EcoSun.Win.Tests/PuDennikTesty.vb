@@ -87,6 +87,64 @@ Public Class PuDennikTesty
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A document whose second line is left without an account (211000 debit 100, a new line with 100 credit): Uložiť
+    ''' a zavrieť is refused with the journal line's rule "Účet musí byť zadaný", the form stays open; closed without
+    ''' saving, the database holds no document and no line.
+    ''' </summary>
+    <Fact>
+    Public Sub Dennik_PolozkaBezUctu_Odmietnuta()
+        Using s As New EcoSunStart()
+            Dim pravidla As New List(Of String)
+            Dim otvoreny As Boolean
+            Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
+                s.Spusti(
+                    Sub(okno)
+                        Dim druhOid, ucet211 As Object
+                        Using uow As New UnitOfWorkEcoSun(s.AppData)
+                            Dim druh = If(uow.FindObject(Of tDruhUctDokladu)(CriteriaOperator.Parse("Druh = 'ID'")), New tDruhUctDokladu(uow) With {.Druh = "ID", .Nazov = "Interný doklad"})
+                            ucet211 = Ucet(uow, "211", "Pokladnica", "211000", "Hlavná pokladnica").Oid
+                            uow.CommitChanges()
+                            druhOid = druh.Oid
+                        End Using
+                        MostikyWinEcosun.Instance.Mostiky(eAplikaciaTypEcosun.PuDll) = New MostikWinPuDll()
+                        MostikyWinEcosun.Instance.MostikPu.InicializujEditForm()
+                        If Not bMDIMain.Okna.ContainsKey("BarPUUctovneKnihyDavka") Then MostikyWinEcosun.Instance.MostikPu.InitMdiOkna(s.AppWin)
+                        Dim menu As New MenuPU(okno)
+                        menu.BarManager.Items("BarPUUctovneKnihyDavka").PerformClick()
+                        Dim panel = DirectCast(Cakaj(Function() Application.OpenForms.OfType(Of GridDavka)().FirstOrDefault()).Controls.Find("UPanelGridDennik", True).First(), uPanelGrid)
+                        Using KedSaOtvori(Of EditDennik)(Sub(f)
+                                                             Zadaj(f, "BLookUpEditXpcDruh", druhOid)
+                                                             Zadaj(f, "BSpinEditCislo", 1D)
+                                                             Zadaj(f, "BLookUpEditXpcUcet", ucet211)
+                                                             Zadaj(f, "BCalcEditMD", 100D)
+                                                             Prvok(Of ucPolozkyTlacitka)(f, "UcPolozkyTlacitka1").NovyClick()
+                                                             Zadaj(f, "BCalcEditDL", 100D)
+                                                             Using ZachytPravidla(pravidla)
+                                                                 f.BarButtonItemUlozZavri.PerformClick()
+                                                                 Cakaj(Function() If(pravidla.Count > 0, pravidla, Nothing))
+                                                             End Using
+                                                             otvoreny = f.Visible
+                                                             ' Closed without saving: the question to save is answered No.
+                                                             Dim odpoved = DevExpress.XtraEditors.XtraMessageBox.Answer
+                                                             DevExpress.XtraEditors.XtraMessageBox.Answer = Function(t, c, b) DialogResult.No
+                                                             f.Close()
+                                                             DevExpress.XtraEditors.XtraMessageBox.Answer = odpoved
+                                                         End Sub)
+                            panel.BarButtonItemNovy.PerformClick()
+                            Cakaj(Function() If(Not Application.OpenForms.OfType(Of EditDennik)().Any(), "zatvorene", Nothing))
+                        End Using
+                    End Sub)
+            End Using
+            Assert.Contains("Critical: Účet musí byť zadaný", pravidla)
+            Assert.True(otvoreny)
+            Using uow As New UnitOfWorkEcoSun(s.AppData)
+                Assert.Empty(New XPCollection(Of tDennikDoklad)(uow))
+                Assert.Empty(New XPCollection(Of tDennik)(uow))
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>Nový in the batch's panel opens EditDennik; vyplnit fills it in and Uložiť a zavrieť stores it.</summary>
     Private Shared Sub Zapis(panel As uPanelGrid, vyplnit As Action(Of EditDennik))
         Dim hotovo As Boolean = False
