@@ -143,7 +143,10 @@ namespace DevExpress.Xpo
         public object GetMemberValue(string propertyName) => ClassInfo.GetMember(propertyName).GetValue(this);
         public void SetMemberValue(string propertyName, object newValue) { ClassInfo.GetMember(propertyName).SetValue(this, newValue); }
         internal object GetServiceValue(string name) { store.TryGetValue(name, out var v); return v; }
-        internal void SetServiceValue(string name, object v) { store[name] = v; }
+        // As XPO's OptimisticLockFieldInDataLayer: the lock value last read from or written to the database, which an
+        // update's condition checks even where the program has since set the field itself (XPObjectObneDor.VynulujVsetkyProperty).
+        internal void SetServiceValue(string name, object v) { store[name] = v; if (isLoading && name == "OptimisticLockField") store[" lockInDataLayer"] = v; }
+        internal int? LockInDataLayer(int? inMemory) => store.TryGetValue(" lockInDataLayer", out var v) ? (int?)v : inMemory;
         object IXPCustomPropertyStore.GetCustomPropertyValue(XPMemberInfo property) => GetServiceValue(property.Name);
         bool IXPCustomPropertyStore.SetCustomPropertyValue(XPMemberInfo property, object theValue) { SetServiceValue(property.Name, theValue); return true; }
         void IXPModificationsStore.SetPropertyModified(XPMemberInfo property, object oldValue) { if (!modifiedOld.ContainsKey(property.Name)) modifiedOld[property.Name] = oldValue; }

@@ -699,7 +699,7 @@ namespace DevExpress.Xpo
                         CriteriaOperator cond = new BinaryOperator(new QueryOperand(key.MappingField, null), new ParameterValue { Value = key.GetStoreValue(o) }, BinaryOperatorType.Equal);
                         if (ci.OptimisticLockField != null)
                         {
-                            var cur = (int?)ci.OptimisticLockField.GetValue(o);
+                            var cur = pb != null ? pb.LockInDataLayer((int?)ci.OptimisticLockField.GetValue(o)) : (int?)ci.OptimisticLockField.GetValue(o);
                             var nv = (cur ?? 0) + 1;
                             upd.Operands.Add(new QueryOperand("OptimisticLockField", null, DBColumnType.Int32)); upd.Parameters.Add(new ParameterValue { Value = nv });
                             if (LockingOption == LockingOption.Optimistic && !members.All(m => m.IsOptimisticLockIgnored))

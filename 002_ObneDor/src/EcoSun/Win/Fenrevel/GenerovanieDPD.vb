@@ -222,7 +222,7 @@ Public Class GenerovanieDPD
         End If
 
         Shipment.addressRecipient.street = dok.AdresaDorucenia.Ulica
-        Dim cislopok = dok.AdresaDorucenia.Supisne & "/" & dok.AdresaDorucenia.Supisne
+        Dim cislopok = dok.AdresaDorucenia.Supisne & "/" & dok.AdresaDorucenia.Orientacne
         Shipment.addressRecipient.houseNumber = If(cislopok = "/", "", cislopok)
         Shipment.addressRecipient.zip = dok.AdresaDorucenia.PSC
         Shipment.addressRecipient.city = dok.AdresaDorucenia.Mesto
