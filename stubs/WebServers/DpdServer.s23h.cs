@@ -20,7 +20,6 @@ namespace WebServers.StandIn
         private readonly Dictionary<string, byte[]> _labels = new Dictionary<string, byte[]>();
         private long _nextParcel = 14120000001L;
         public readonly List<JObject> Accepted = new List<JObject>();
-        public readonly List<string> LabelsFetched = new List<string>();
 
         public IEnumerable<string> Hosts => new[] { "capi.dpdportal.sk", "api.dpdportal.sk", "capi.dpd.sk", "api.dpd.sk" };
 
@@ -36,7 +35,6 @@ namespace WebServers.StandIn
                 {
                     string id = r.Path.Substring(7).Replace(".pdf", "");
                     if (!_labels.TryGetValue(id, out var pdf)) return HttpResponse.Json(404, "{\"error\":\"label not found\"}");
-                    LabelsFetched.Add(id);
                     return new HttpResponse { ContentType = "application/pdf", Body = pdf };
                 }
                 string path = r.Host == "capi.dpdportal.sk" ? "/apix/shipment" : "/shipment/json";
