@@ -89,7 +89,7 @@ Public Class VyrobaTesty
     End Sub
 
     ''' <summary>The trade module with its production on (a receipt without a transfer allowed) and its rights given.</summary>
-    Private Shared Sub ZapniVyrobu(s As EcoSunStart)
+    Friend Shared Sub ZapniVyrobu(s As EcoSunStart)
         s.AppData.SpolocneAppData.Moduly.Fenrevel = True
         s.AppData.Nastavenia.Global.FenrevelModulySklad = True
         s.AppData.Nastavenia.Global.FenrevelModulyRozsirenaVyroba = True
@@ -106,7 +106,7 @@ Public Class VyrobaTesty
     End Sub
 
     ''' <summary>Nový: type and warehouse; items tab, Nový: warehouse, card, pieces; Uložiť a zavrieť on the item and the order.</summary>
-    Private Shared Sub NovyPrikaz(panel As uPanelGridVyrobnyPrikaz, typ As Guid, sklad As Guid, karta As Guid, kusy As Decimal)
+    Friend Shared Sub NovyPrikaz(panel As uPanelGridVyrobnyPrikaz, typ As Guid, sklad As Guid, karta As Guid, kusy As Decimal)
         Dim chyba As Exception = Nothing
         Dim hotovo As Boolean = False
         Using KedSaOtvori(Of EditVyrobnyPrikaz)(
@@ -217,7 +217,7 @@ Public Class VyrobaTesty
     End Sub
 
     ''' <summary>A designer member of the window (Friend in 002), by its name.</summary>
-    Private Shared Function Clen(o As Object, meno As String) As Object
+    Friend Shared Function Clen(o As Object, meno As String) As Object
         Return o.GetType().GetProperty(meno, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(o)
     End Function
 End Class

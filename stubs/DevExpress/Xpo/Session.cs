@@ -329,6 +329,7 @@ namespace DevExpress.Xpo
         internal List<object> LoadObjectsCore(ObjectsQuery q)
         {
             var ci = q.ClassInfo;
+            if (!ci.IsPersistent) return new List<object>(); // a non-persistent class has no table: XPO loads none of it
             EnsureSchema(ci);
             var conv = new CriteriaToStatement(this, ci, "N0", null);
             var st = new SelectStatement(ci.Table, "N0");
