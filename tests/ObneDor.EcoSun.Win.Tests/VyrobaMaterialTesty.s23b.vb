@@ -12,8 +12,8 @@ Public Class VyrobaMaterialTesty
     ''' A product whose bill of materials takes 2 pieces of sheet metal per piece into the production warehouse "Výroba",
     ''' 20 pieces of the sheet on stock; the order type 700-00 with its material transfer type 253-00 (receipt without a
     ''' transfer not allowed). An order of 4 pieces; "Generovať prevod materiálu do výroby", "Naplniť množstvo", "Generovať":
-    ''' one transfer of type 253-00 from the main warehouse to "Výroba" with the sheet's 8 pieces, the order placed, and
-    ''' the sheet's card holds 12.
+    ''' one transfer of type 253-00 from the main warehouse to "Výroba" with the sheet's 8 pieces, the order placed, the
+    ''' sheet's card holds 12 and its card on "Výroba" 8.
     ''' </summary>
     <Fact>
     Public Sub VyrobnyPrikaz_PrevodMaterialuDoVyroby()
@@ -89,6 +89,8 @@ Public Class VyrobaMaterialTesty
                 Assert.Equal(materialOid, riadok.SkladKarta.Oid)
                 Assert.Equal(8D, riadok.Vydaj)
                 Assert.Equal(12D, uow.GetObjectByKey(Of tKartaSkladova)(materialOid).Stav)
+                ' The transfer's counterpart, a receipt 153-00, holds the 8 pieces on the production warehouse's card.
+                Assert.Equal(8D, New XPQuery(Of tKartaSkladova)(uow).Single(Function(k) k.Sklad.Nazov = "Výroba").Stav)
             End Using
         End Using
     End Sub
