@@ -334,8 +334,8 @@ Public Class ImportIneMoney
 
         FA.VS = variabilnySymbol
         FA.CisloKV = variabilnySymbol
-        If xmlHelper.GetElementValueByPath("//MoneyData/SeznamFaktVyd/FaktVyd/Splatno", lPoradie).Length > 2 Then
-            FA.DatumSplatnosti = CDate(xmlHelper.GetElementValueByPath("//MoneyData/SeznamFaktVyd/FaktVyd/Splatno", lPoradie))
+        If xmlHelper.GetElementValueByParentPath("//MoneyData/SeznamFaktVyd/FaktVyd", lPoradie, "Splatno").Length > 2 Then
+            FA.DatumSplatnosti = CDate(xmlHelper.GetElementValueByParentPath("//MoneyData/SeznamFaktVyd/FaktVyd", lPoradie, "Splatno"))
         Else
             FA.DatumSplatnosti = FA.Datum
         End If
@@ -581,7 +581,7 @@ Public Class ImportIneMoney
         Dim dph22 As Decimal = 0
         Dim celkem As Decimal = 0
 
-        baseText = xmlHelper.GetElementValueByPath("//MoneyData/SeznamFaktVyd/FaktVyd/SouhrnDPH/Zaklad0", lPoradie)
+        baseText = xmlHelper.GetElementValueByParentPath("//MoneyData/SeznamFaktVyd/FaktVyd", lPoradie, "SouhrnDPH/Zaklad0")
 
         ' Convert.ToDecimal uses the current culture, so the dot from the file is turned into a
         ' comma first; this relies on a comma decimal separator. An empty Zaklad0 makes
@@ -595,8 +595,8 @@ Public Class ImportIneMoney
 
         dane0 = Convert.ToDecimal(ChrTran(baseText, ".", ","))
 
-        baseText = xmlHelper.GetElementValueByPath("//MoneyData/SeznamFaktVyd/FaktVyd/SouhrnDPH/Zaklad5", lPoradie)
-        itemText = xmlHelper.GetElementValueByPath("//MoneyData/SeznamFaktVyd/FaktVyd/SouhrnDPH/DPH5", lPoradie)
+        baseText = xmlHelper.GetElementValueByParentPath("//MoneyData/SeznamFaktVyd/FaktVyd", lPoradie, "SouhrnDPH/Zaklad5")
+        itemText = xmlHelper.GetElementValueByParentPath("//MoneyData/SeznamFaktVyd/FaktVyd", lPoradie, "SouhrnDPH/DPH5")
 
         If Convert.ToDecimal(ChrTran(baseText, ".", ",")) <> 0 Then
             mPolFS = New tPolFS(muow)
@@ -608,8 +608,8 @@ Public Class ImportIneMoney
         dane5 = Convert.ToDecimal(ChrTran(baseText, ".", ","))
         dph5 = Convert.ToDecimal(ChrTran(itemText, ".", ","))
 
-        baseText = xmlHelper.GetElementValueByPath("//MoneyData/SeznamFaktVyd/FaktVyd/SouhrnDPH/Zaklad19", lPoradie)
-        itemText = xmlHelper.GetElementValueByPath("//MoneyData/SeznamFaktVyd/FaktVyd/SouhrnDPH/DPH19", lPoradie)
+        baseText = xmlHelper.GetElementValueByParentPath("//MoneyData/SeznamFaktVyd/FaktVyd", lPoradie, "SouhrnDPH/Zaklad19")
+        itemText = xmlHelper.GetElementValueByParentPath("//MoneyData/SeznamFaktVyd/FaktVyd", lPoradie, "SouhrnDPH/DPH19")
 
         ' The 19 band is optional, but if only one of Zaklad19 and DPH19 is empty, the conversion
         ' throws.
@@ -625,8 +625,8 @@ Public Class ImportIneMoney
             dph19 = Convert.ToDecimal(ChrTran(itemText, ".", ","))
         End If
 
-        baseText = xmlHelper.GetElementValueByPath("//MoneyData/SeznamFaktVyd/FaktVyd/SouhrnDPH/Zaklad22", lPoradie)
-        itemText = xmlHelper.GetElementValueByPath("//MoneyData/SeznamFaktVyd/FaktVyd/SouhrnDPH/DPH22", lPoradie)
+        baseText = xmlHelper.GetElementValueByParentPath("//MoneyData/SeznamFaktVyd/FaktVyd", lPoradie, "SouhrnDPH/Zaklad22")
+        itemText = xmlHelper.GetElementValueByParentPath("//MoneyData/SeznamFaktVyd/FaktVyd", lPoradie, "SouhrnDPH/DPH22")
         If Convert.ToDecimal(ChrTran(baseText, ".", ",")) <> 0 Then
             mPolFS = New tPolFS(muow)
             mPolFS.SetDokladFenrevel(OasisHlavicka)
@@ -635,7 +635,7 @@ Public Class ImportIneMoney
         End If
         dane22 = Convert.ToDecimal(ChrTran(baseText, ".", ","))
         dph22 = Convert.ToDecimal(ChrTran(itemText, ".", ","))
-        celkem = Convert.ToDecimal(ChrTran(xmlHelper.GetElementValueByPath("//MoneyData/SeznamFaktVyd/FaktVyd/Celkem", lPoradie), ".", ","))
+        celkem = Convert.ToDecimal(ChrTran(xmlHelper.GetElementValueByParentPath("//MoneyData/SeznamFaktVyd/FaktVyd", lPoradie, "Celkem"), ".", ","))
 
         Dim spolu As Decimal = dane0 + dane5 + dane19 + dane22 + dph5 + dph19 + dph22
 
