@@ -61,10 +61,11 @@ Public Class bPanelData
     Public Overridable Sub OnPanelVisibleChanged(ByVal panel As bPanelData)
     End Sub
 
-    ''' <summary>A child panel shown or hidden (its tab picked) tells itself, so its parent binds the visible children anew.</summary>
+    ''' <summary>A child panel shown or hidden (its tab picked) in a window that is up tells itself, so its parent binds the
+    ''' visible children anew; while the window loads, its Load binds them.</summary>
     Protected Overrides Sub OnVisibleChanged(e As EventArgs)
         MyBase.OnVisibleChanged(e)
-        If ParentPanel IsNot Nothing Then OnPanelVisibleChanged(Me)
+        If ParentPanel IsNot Nothing AndAlso If(TryCast(FindForm(), bXtraForm)?.Loaded, False) Then OnPanelVisibleChanged(Me)
     End Sub
 
     ''' <summary>Asks the handlers whether an edit form may open; True when one stops it.</summary>
