@@ -81,6 +81,8 @@ Public Class OasisOpravnenia
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "OPR_FENREVEL_ZmenaEvidovatSarzeExpiracie", "Zmena evidencie šarží a expirácií", "Karty")
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "OPR_FENREVEL_BlokovanieSarzi", "Blokovanie šarží", "Karty")
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "OPR_FENREVEL_ZmenaMaxTOZlavy", "Zmena maximálnej zľavy tovaru pre odberateľa", "Karty")
+		' The point of sale's card payment, which 002 ShopPredajKVydaniu5c asks for before it takes a card.
+		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Shop, "SHOP_PlatidloKarta", "Platba platobnou kartou", "SHOP")
 		lUow.CommitChanges()
 	End Sub
 End Class
