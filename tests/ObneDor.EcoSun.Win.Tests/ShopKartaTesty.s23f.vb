@@ -34,6 +34,8 @@ Public Class ShopKartaTesty
                             Dim karta As New tKartaSkladova(uow) With {.Sklad = sklad, .Katalog = katalog, .Cislo = "MIN-15", .Nazov = "Minerálka 1,5 l", .Stav00 = 10D}
                             Dim pocitac As New tPocitac(uow) With {.Nazov = Systemove.VratPocitacNazov(), .PocitacID = Systemove.VratPocitacID()}
                             Dim pokladna As New tFiskalPokladna(uow) With {.DKP = "E-812345678900001", .SN = "DEMO-001", .Popis = "Emulátor", .Typ = FiscalEcoSun.eTypFiscal.Emulator, .Pocitac = pocitac, .Aktivna = True}
+                            ' The card kind of payment (SHOP > Číselníky > Druhy platidiel; only cash is made on demand).
+                            Dim platidloKarta As New tDruhPlatidla(uow) With {.Kod = "KAR", .Nazov = "Platobná karta", .DruhPlatidla = eDruhPlatidla.PlatobnaKarta}
                             uow.CommitChanges()
                             kartaOid = karta.Oid
                         End Using
@@ -133,7 +135,6 @@ Public Class ShopKartaTesty
         End Using
         Dim doklady = Directory.GetFiles(Path.Combine(emulator, "Printer"), "*_PD.txt", SearchOption.AllDirectories)
         Dim text = File.ReadAllText(doklady.Single())
-        Console.WriteLine(text)
         Assert.Matches("Minerálka 1,5 l +1,000 ks +6,15", text)
         Assert.Matches("(?i)kart\w* +6,15", text)
         Directory.Delete(emulator, True)
