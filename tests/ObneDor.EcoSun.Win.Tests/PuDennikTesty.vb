@@ -87,6 +87,51 @@ Public Class PuDennikTesty
         End Using
     End Sub
 
+    ''' <summary>Nový in the batch's panel opens EditDennik; vyplnit fills it in and Uložiť a zavrieť stores it.</summary>
+    Private Shared Sub Zapis(panel As uPanelGrid, vyplnit As Action(Of EditDennik))
+        Dim hotovo As Boolean = False
+        Using KedSaOtvori(Of EditDennik)(Sub(f)
+                                             vyplnit(f)
+                                             f.BarButtonItemUlozZavri.PerformClick()
+                                             hotovo = True
+                                         End Sub)
+            panel.BarButtonItemNovy.PerformClick()
+            Cakaj(Function() If(hotovo AndAlso Not Application.OpenForms.OfType(Of EditDennik)().Any(Function(x) x.Visible), "zatvorene", Nothing))
+        End Using
+        Assert.True(hotovo, "the journal document's edit window did not open")
+    End Sub
+
+    ''' <summary>An analytic account under its synthetic account, as the chart of accounts holds it.</summary>
+    Friend Shared Function Ucet(uow As UnitOfWorkEcoSun, synt As String, syntNazov As String, cislo As String, nazov As String) As tUcetAnalytika
+        Dim s = If(uow.FindObject(Of tUcetSyntetika)(CriteriaOperator.Parse("Ucet = ?", synt)), New tUcetSyntetika(uow) With {.Ucet = synt, .Nazov = syntNazov})
+        Return If(uow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse("Ucet = ?", cislo)), New tUcetAnalytika(uow) With {.Syntetika = s, .Ucet = cislo, .Nazov = nazov})
+    End Function
+
+    ''' <summary>Types a value into the form's editor and leaves it (the binding writes it to the record).</summary>
+    Friend Shared Sub Zadaj(f As Form, meno As String, hodnota As Object)
+        Dim editor = DirectCast(f.Controls.Find(meno, True).First(), DevExpress.XtraEditors.BaseEdit)
+        editor.EditValue = hodnota
+        For Each b As Binding In editor.DataBindings
+            b.WriteValue()
+        Next
+    End Sub
+
+    ''' <summary>Lets the window's messages run until podmienka gives something (up to a minute).</summary>
+    Friend Shared Function Cakaj(Of T As Class)(podmienka As Func(Of T)) As T
+        Dim koniec = Date.Now.AddSeconds(60)
+        Do
+            Dim v = podmienka()
+            If v IsNot Nothing Then Return v
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop While Date.Now < koniec
+        Return Nothing
+    End Function
+End Class
+
+''' <summary>The journal line's account rule (issue 22), in a process of its own as every program start.</summary>
+Public Class PuDennikUctyTesty
+
     ''' <summary>
     ''' A document whose second line is left without an account (211000 debit 100, a new line with 100 credit): Uložiť
     ''' a zavrieť is refused with the journal line's rule "Účet musí byť zadaný", the form stays open; closed without
@@ -103,7 +148,7 @@ Public Class PuDennikTesty
                         Dim druhOid, ucet211 As Object
                         Using uow As New UnitOfWorkEcoSun(s.AppData)
                             Dim druh = If(uow.FindObject(Of tDruhUctDokladu)(CriteriaOperator.Parse("Druh = 'ID'")), New tDruhUctDokladu(uow) With {.Druh = "ID", .Nazov = "Interný doklad"})
-                            ucet211 = Ucet(uow, "211", "Pokladnica", "211000", "Hlavná pokladnica").Oid
+                            ucet211 = PuDennikTesty.Ucet(uow, "211", "Pokladnica", "211000", "Hlavná pokladnica").Oid
                             uow.CommitChanges()
                             druhOid = druh.Oid
                         End Using
@@ -112,17 +157,17 @@ Public Class PuDennikTesty
                         If Not bMDIMain.Okna.ContainsKey("BarPUUctovneKnihyDavka") Then MostikyWinEcosun.Instance.MostikPu.InitMdiOkna(s.AppWin)
                         Dim menu As New MenuPU(okno)
                         menu.BarManager.Items("BarPUUctovneKnihyDavka").PerformClick()
-                        Dim panel = DirectCast(Cakaj(Function() Application.OpenForms.OfType(Of GridDavka)().FirstOrDefault()).Controls.Find("UPanelGridDennik", True).First(), uPanelGrid)
+                        Dim panel = DirectCast(PuDennikTesty.Cakaj(Function() Application.OpenForms.OfType(Of GridDavka)().FirstOrDefault()).Controls.Find("UPanelGridDennik", True).First(), uPanelGrid)
                         Using KedSaOtvori(Of EditDennik)(Sub(f)
-                                                             Zadaj(f, "BLookUpEditXpcDruh", druhOid)
-                                                             Zadaj(f, "BSpinEditCislo", 1D)
-                                                             Zadaj(f, "BLookUpEditXpcUcet", ucet211)
-                                                             Zadaj(f, "BCalcEditMD", 100D)
+                                                             PuDennikTesty.Zadaj(f, "BLookUpEditXpcDruh", druhOid)
+                                                             PuDennikTesty.Zadaj(f, "BSpinEditCislo", 1D)
+                                                             PuDennikTesty.Zadaj(f, "BLookUpEditXpcUcet", ucet211)
+                                                             PuDennikTesty.Zadaj(f, "BCalcEditMD", 100D)
                                                              Prvok(Of ucPolozkyTlacitka)(f, "UcPolozkyTlacitka1").NovyClick()
-                                                             Zadaj(f, "BCalcEditDL", 100D)
+                                                             PuDennikTesty.Zadaj(f, "BCalcEditDL", 100D)
                                                              Using ZachytPravidla(pravidla)
                                                                  f.BarButtonItemUlozZavri.PerformClick()
-                                                                 Cakaj(Function() If(pravidla.Count > 0, pravidla, Nothing))
+                                                                 PuDennikTesty.Cakaj(Function() If(pravidla.Count > 0, pravidla, Nothing))
                                                              End Using
                                                              otvoreny = f.Visible
                                                              ' Closed without saving: the question to save is answered No.
@@ -132,7 +177,7 @@ Public Class PuDennikTesty
                                                              DevExpress.XtraEditors.XtraMessageBox.Answer = odpoved
                                                          End Sub)
                             panel.BarButtonItemNovy.PerformClick()
-                            Cakaj(Function() If(Not Application.OpenForms.OfType(Of EditDennik)().Any(), "zatvorene", Nothing))
+                            PuDennikTesty.Cakaj(Function() If(Not Application.OpenForms.OfType(Of EditDennik)().Any(), "zatvorene", Nothing))
                         End Using
                     End Sub)
             End Using
@@ -144,45 +189,4 @@ Public Class PuDennikTesty
             End Using
         End Using
     End Sub
-
-    ''' <summary>Nový in the batch's panel opens EditDennik; vyplnit fills it in and Uložiť a zavrieť stores it.</summary>
-    Private Shared Sub Zapis(panel As uPanelGrid, vyplnit As Action(Of EditDennik))
-        Dim hotovo As Boolean = False
-        Using KedSaOtvori(Of EditDennik)(Sub(f)
-                                             vyplnit(f)
-                                             f.BarButtonItemUlozZavri.PerformClick()
-                                             hotovo = True
-                                         End Sub)
-            panel.BarButtonItemNovy.PerformClick()
-            Cakaj(Function() If(hotovo AndAlso Not Application.OpenForms.OfType(Of EditDennik)().Any(Function(x) x.Visible), "zatvorene", Nothing))
-        End Using
-        Assert.True(hotovo, "the journal document's edit window did not open")
-    End Sub
-
-    ''' <summary>An analytic account under its synthetic account, as the chart of accounts holds it.</summary>
-    Private Shared Function Ucet(uow As UnitOfWorkEcoSun, synt As String, syntNazov As String, cislo As String, nazov As String) As tUcetAnalytika
-        Dim s = If(uow.FindObject(Of tUcetSyntetika)(CriteriaOperator.Parse("Ucet = ?", synt)), New tUcetSyntetika(uow) With {.Ucet = synt, .Nazov = syntNazov})
-        Return If(uow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse("Ucet = ?", cislo)), New tUcetAnalytika(uow) With {.Syntetika = s, .Ucet = cislo, .Nazov = nazov})
-    End Function
-
-    ''' <summary>Types a value into the form's editor and leaves it (the binding writes it to the record).</summary>
-    Private Shared Sub Zadaj(f As Form, meno As String, hodnota As Object)
-        Dim editor = DirectCast(f.Controls.Find(meno, True).First(), DevExpress.XtraEditors.BaseEdit)
-        editor.EditValue = hodnota
-        For Each b As Binding In editor.DataBindings
-            b.WriteValue()
-        Next
-    End Sub
-
-    ''' <summary>Lets the window's messages run until podmienka gives something (up to a minute).</summary>
-    Private Shared Function Cakaj(Of T As Class)(podmienka As Func(Of T)) As T
-        Dim koniec = Date.Now.AddSeconds(60)
-        Do
-            Dim v = podmienka()
-            If v IsNot Nothing Then Return v
-            Application.DoEvents()
-            Threading.Thread.Sleep(50)
-        Loop While Date.Now < koniec
-        Return Nothing
-    End Function
 End Class
