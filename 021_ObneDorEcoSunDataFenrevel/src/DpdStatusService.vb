@@ -12,7 +12,6 @@ Public Class DpdStatusService
     Private ReadOnly hostName As String
     Private ReadOnly userName As String
     Private ReadOnly password As String
-    Private port As Integer
     Private session As Session
 
 
@@ -25,14 +24,12 @@ Public Class DpdStatusService
     Public Sub New(oAplikaciaData As AplikaciaData, pripojenieFTP As tPripojenieFTP)
         Me.New(pripojenieFTP.Server, pripojenieFTP.Uzivatel, pripojenieFTP.Heslo)
         Me.oAplikaciaData = oAplikaciaData
-        Me.port = pripojenieFTP.Port
     End Sub
 
     Public Function Connect() As Boolean
         Dim sessionOptions = New SessionOptions() With {
             .Protocol = Protocol.Sftp,
             .HostName = hostName,
-            .PortNumber = port,
             .UserName = userName,
             .Password = password,
             .SshHostKeyPolicy = SshHostKeyPolicy.GiveUpSecurityAndAcceptAny

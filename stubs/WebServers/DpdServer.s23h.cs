@@ -11,7 +11,7 @@ using Newtonsoft.Json.Linq;
 
 namespace WebServers.StandIn
 {
-    public partial class DpdServer : IHttpHost
+    public class DpdServer : IHttpHost
     {
         public class Account { public string Email, ClientKey, DelisId; public HashSet<string> SenderIds = new HashSet<string>(); public HashSet<int> BankIds = new HashSet<int>(); }
 

@@ -23,9 +23,7 @@ Public NotInheritable Class EcoSunStart
         Directory.SetCurrentDirectory(Adresar)
         Global.ObneDor.EcoSun.Exe.MostikyDataMain.InitInstance()
         Dim hlavny As New AplikaciaMainEcoSun()
-        ' 039 hands 002's services (the PDF service of the parcel checks' mails, ...) to the start and the window object.
-        Dim sluzby As New Global.ObneDor.EcoSun.Win.Fenrevel.EcoSunServices()
-        Dim spustac As New SpustacieParametreEcoSun(Licencie.DefaultModul, hlavny, sluzby)
+        Dim spustac As New SpustacieParametreEcoSun(Licencie.DefaultModul, hlavny, Nothing)
         Global.ObneDor.EcoSun.Exe.MostikyWinMain.InitInstance()
         AppData = New AplikaciaDataEcosun(Licencie.DefaultModul, New SpolocneAppDataEcoSun())
         AppData.AplikaciaCfg.CestaDatoveProstredia = Adresar
@@ -36,7 +34,7 @@ Public NotInheritable Class EcoSunStart
         ' The user's language, which the log-in form switches on (036 SpravaDatovehoProstredia.DPPrihlasenie); the
         ' automatic log-in does not, so it runs in the machine's culture, Slovak where the program is used.
         AplikaciaWin.ZapniCultureInfo(AppData.SpolocneAppBase.SkratkaJazyka)
-        AppWin = New AplikaciaWinEcoSun(AppData, New SpolocneAppWinEcoSun, sluzby)
+        AppWin = New AplikaciaWinEcoSun(AppData, New SpolocneAppWinEcoSun)
         hlavny.AddToDict(AppData.StartRot, AppWin)
         hlavny.ROTDict = AppData.ROTDict
         AppWin.oAplikaciaMain = hlavny
