@@ -8,45 +8,51 @@ Imports YeastarHub
 Public Class CrmTelefonTesty
 
     ''' <summary>
-    ''' First start: an organisation with its phone number; the phone settings as the settings pages (parCrm, parCrmXapi)
-    ''' keep them (exchange Yeastar at the stand-in, dialing from the CRM, the user's call window) and the user's extension
-    ''' 101 (the user's form). Second start: the exchange rings extension 101 from the organisation's number and the alert
-    ''' shows the organisation; then CRM -> Organizácie, its tab of numbers, Oprava on the number, the dial button and
-    ''' Vytočiť: the stand-in dials that number from extension 101.
+    ''' The main window makes its alerter in its Load, so the settings are the user's saved ones: the program's log-in
+    ''' (which creates the environment) and data preparation, then the phone settings as the settings pages (parCrm,
+    ''' parCrmXapi) keep them (exchange Yeastar at the stand-in, dialing from the CRM, the user's call window) and the
+    ''' user's extension 101 (the user's form) are saved. Then the start with the user logged in: the exchange rings
+    ''' extension 101 from an organisation's number and the alert shows the organisation; CRM -> Organizácie, its tab of
+    ''' numbers, Oprava on the number, the dial button and Vytočiť: the stand-in dials that number from extension 101.
     ''' </summary>
-    <Fact(Skip:="Unfinished (helper s23-c): the second AplikaciaWin.Start in one process does not come up (hangs); the alerter is made only in the main window's Load, so the settings must be in the database before a start")>
+    <Fact(Skip:="Unfinished (helper s23-c): after the log-in and data preparation before the start the run passes the data preparation (""Spracovanie dokončené."") and then does not finish within 15 minutes; where it stops is not yet taken")>
     Public Sub PrichadzajuciHovor_UkazeOrganizaciu_VytocenieJejCisla()
         Using hub As New YeastarHubServer("ecosun", "tajne"), s As New EcoSunStart()
             hub.Start()
-            Dim orgOid As Guid
-            Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
-                s.Spusti(
-                    Sub(okno)
-                        Using uow As New UnitOfWorkEcoSun(s.AppData)
-                            Dim org As New tOrganizacia(uow) With {.Nazov = "Agrofarma Hron s.r.o."}
-                            Dim cislo As New tKomunikacneCislo(uow) With {.Cislo = "0486112233", .Organizacia = org,
-                                .TypCisla = uow.FindObject(Of tTypCisla)(CriteriaOperator.Parse("TypID = ?", eTypCisla.Telefón))}
-                            uow.GetObjectByKey(Of tUzivatel)(s.AppData.AktualnyUzivatel.Oid).Klapka = 101
-                            uow.CommitChanges()
-                            orgOid = org.Oid
-                        End Using
-                        With s.AppData.Nastavenia.Global
-                            .TypUstredne = eTypUstredne.Yeastar
-                            .YeastarUrl = "127.0.0.1"
-                            .YeastarPort = hub.Port.ToString()
-                            .YeastarMeno = "ecosun"
-                            .YeastarHeslo = "tajne"
-                            .CrmXapiPouzivat = True
-                        End With
-                        s.AppData.Nastavenia.Uzivatel.CrmXapiPopupOkno = True
-                        s.AppData.Nastavenia.Ulozit(s.AppData)
-                    End Sub)
+            ' The data preparation's notices (as at every start) are confirmed.
+            DevExpress.XtraEditors.XtraMessageBox.Answer = Function(text, caption, buttons) DialogResult.OK
+            Assert.True(s.AppWin.PrihlasenieUzivatela(s.AppWin, True))
+            s.AppWin.InicializujData(EcoSpustit.Startovacieparametre, False)
+            Using uow As New UnitOfWorkEcoSun(s.AppData)
+                uow.GetObjectByKey(Of tUzivatel)(s.AppData.AktualnyUzivatel.Oid).Klapka = 101
+                uow.CommitChanges()
             End Using
+            s.AppData.AktualnyUzivatel.Reload()
+            With s.AppData.Nastavenia.Global
+                .TypUstredne = eTypUstredne.Yeastar
+                .YeastarUrl = "127.0.0.1"
+                .YeastarPort = hub.Port.ToString()
+                .YeastarMeno = "ecosun"
+                .YeastarHeslo = "tajne"
+                .CrmXapiPouzivat = True
+            End With
+            s.AppData.Nastavenia.Uzivatel.CrmXapiPopupOkno = True
+            s.AppData.Nastavenia.Ulozit(s.AppData)
+            s.AppWin.OdhlasenieUzivatela(s.AppData)
+
             Dim upozornenie As DevExpress.XtraBars.Alerter.AlertInfo = Nothing
             Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
                 s.Spusti(
                     Sub(okno)
-                        Console.WriteLine($"alerter: {okno.oXapiAlerter IsNot Nothing}, klapka {s.AppData.AktualnyUzivatel.Klapka}, typ {s.AppData.Nastavenia.Global.TypUstredne}")
+                        Dim orgOid As Guid
+                        Using uow As New UnitOfWorkEcoSun(s.AppData)
+                            Dim org As New tOrganizacia(uow) With {.Nazov = "Agrofarma Hron s.r.o."}
+                            Dim cislo As New tKomunikacneCislo(uow) With {.Cislo = "0486112233", .Organizacia = org,
+                                .TypCisla = uow.FindObject(Of tTypCisla)(CriteriaOperator.Parse("TypID = ?", eTypCisla.Telefón))}
+                            uow.CommitChanges()
+                            orgOid = org.Oid
+                        End Using
+                        Console.WriteLine($"alerter: {okno.oXapiAlerter IsNot Nothing}, klapka {s.AppData.AktualnyUzivatel.Klapka}, admin {s.AppData.IsAdmin}")
                         Dim alert = okno.oXapiAlerter.XapiAlert
                         ' The exchange rings until the client has subscribed to its extension and the alert is up.
                         upozornenie = CrmOknaTesty.Cakaj(
