@@ -15,7 +15,7 @@ Public Class CrmTelefonTesty
     ''' extension 101 from an organisation's number and the alert shows the organisation; CRM -> Organizácie, its tab of
     ''' numbers, Oprava on the number, the dial button and Vytočiť: the stand-in dials that number from extension 101.
     ''' </summary>
-    <Fact(Skip:="Unfinished (helper s23-c): after the log-in and data preparation before the start the run passes the data preparation (""Spracovanie dokončené."") and then does not finish within 15 minutes; where it stops is not yet taken")>
+    <Fact(Skip:="Unfinished (helper s23-c): after the data preparation before the start the test thread recurses without end in tUzivatel.NacitajAktualneOpravneniaAgendy -> OpravneniaAgenda -> XPCollectionSun security criteria -> AktualneOpravneniaAgendy; AplikaciaWin.Start loads the permissions (NacitajOpravnenieAktualnehoUzivatela) before anything reads data, the test does not yet")>
     Public Sub PrichadzajuciHovor_UkazeOrganizaciu_VytocenieJejCisla()
         Using hub As New YeastarHubServer("ecosun", "tajne"), s As New EcoSunStart()
             hub.Start()
