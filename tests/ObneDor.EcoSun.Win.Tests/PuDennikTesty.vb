@@ -102,13 +102,13 @@ Public Class PuDennikTesty
     End Sub
 
     ''' <summary>An analytic account under its synthetic account, as the chart of accounts holds it.</summary>
-    Private Shared Function Ucet(uow As UnitOfWorkEcoSun, synt As String, syntNazov As String, cislo As String, nazov As String) As tUcetAnalytika
+    Friend Shared Function Ucet(uow As UnitOfWorkEcoSun, synt As String, syntNazov As String, cislo As String, nazov As String) As tUcetAnalytika
         Dim s = If(uow.FindObject(Of tUcetSyntetika)(CriteriaOperator.Parse("Ucet = ?", synt)), New tUcetSyntetika(uow) With {.Ucet = synt, .Nazov = syntNazov})
         Return If(uow.FindObject(Of tUcetAnalytika)(CriteriaOperator.Parse("Ucet = ?", cislo)), New tUcetAnalytika(uow) With {.Syntetika = s, .Ucet = cislo, .Nazov = nazov})
     End Function
 
     ''' <summary>Types a value into the form's editor and leaves it (the binding writes it to the record).</summary>
-    Private Shared Sub Zadaj(f As Form, meno As String, hodnota As Object)
+    Friend Shared Sub Zadaj(f As Form, meno As String, hodnota As Object)
         Dim editor = DirectCast(f.Controls.Find(meno, True).First(), DevExpress.XtraEditors.BaseEdit)
         editor.EditValue = hodnota
         For Each b As Binding In editor.DataBindings
@@ -117,7 +117,7 @@ Public Class PuDennikTesty
     End Sub
 
     ''' <summary>Lets the window's messages run until podmienka gives something (up to a minute).</summary>
-    Private Shared Function Cakaj(Of T As Class)(podmienka As Func(Of T)) As T
+    Friend Shared Function Cakaj(Of T As Class)(podmienka As Func(Of T)) As T
         Dim koniec = Date.Now.AddSeconds(60)
         Do
             Dim v = podmienka()
@@ -127,4 +127,66 @@ Public Class PuDennikTesty
         Loop While Date.Now < koniec
         Return Nothing
     End Function
+End Class
+
+''' <summary>The journal line's account rule (issue 22), in a process of its own as every program start.</summary>
+Public Class PuDennikUctyTesty
+
+    ''' <summary>
+    ''' A document whose second line is left without an account (211000 debit 100, a new line with 100 credit): Uložiť
+    ''' a zavrieť is refused with the journal line's rule "Účet musí byť zadaný", the form stays open; closed without
+    ''' saving, the database holds no document and no line.
+    ''' </summary>
+    <Fact>
+    Public Sub Dennik_PolozkaBezUctu_Odmietnuta()
+        Using s As New EcoSunStart()
+            Dim pravidla As New List(Of String)
+            Dim otvoreny As Boolean
+            Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
+                s.Spusti(
+                    Sub(okno)
+                        Dim druhOid, ucet211 As Object
+                        Using uow As New UnitOfWorkEcoSun(s.AppData)
+                            Dim druh = If(uow.FindObject(Of tDruhUctDokladu)(CriteriaOperator.Parse("Druh = 'ID'")), New tDruhUctDokladu(uow) With {.Druh = "ID", .Nazov = "Interný doklad"})
+                            ucet211 = PuDennikTesty.Ucet(uow, "211", "Pokladnica", "211000", "Hlavná pokladnica").Oid
+                            uow.CommitChanges()
+                            druhOid = druh.Oid
+                        End Using
+                        MostikyWinEcosun.Instance.Mostiky(eAplikaciaTypEcosun.PuDll) = New MostikWinPuDll()
+                        MostikyWinEcosun.Instance.MostikPu.InicializujEditForm()
+                        If Not bMDIMain.Okna.ContainsKey("BarPUUctovneKnihyDavka") Then MostikyWinEcosun.Instance.MostikPu.InitMdiOkna(s.AppWin)
+                        Dim menu As New MenuPU(okno)
+                        menu.BarManager.Items("BarPUUctovneKnihyDavka").PerformClick()
+                        Dim panel = DirectCast(PuDennikTesty.Cakaj(Function() Application.OpenForms.OfType(Of GridDavka)().FirstOrDefault()).Controls.Find("UPanelGridDennik", True).First(), uPanelGrid)
+                        Using KedSaOtvori(Of EditDennik)(Sub(f)
+                                                             PuDennikTesty.Zadaj(f, "BLookUpEditXpcDruh", druhOid)
+                                                             PuDennikTesty.Zadaj(f, "BSpinEditCislo", 1D)
+                                                             PuDennikTesty.Zadaj(f, "BLookUpEditXpcUcet", ucet211)
+                                                             PuDennikTesty.Zadaj(f, "BCalcEditMD", 100D)
+                                                             Prvok(Of ucPolozkyTlacitka)(f, "UcPolozkyTlacitka1").NovyClick()
+                                                             PuDennikTesty.Zadaj(f, "BCalcEditDL", 100D)
+                                                             Using ZachytPravidla(pravidla)
+                                                                 f.BarButtonItemUlozZavri.PerformClick()
+                                                                 PuDennikTesty.Cakaj(Function() If(pravidla.Count > 0, pravidla, Nothing))
+                                                             End Using
+                                                             otvoreny = f.Visible
+                                                             ' Closed without saving: the question to save is answered No.
+                                                             Dim odpoved = DevExpress.XtraEditors.XtraMessageBox.Answer
+                                                             DevExpress.XtraEditors.XtraMessageBox.Answer = Function(t, c, b) DialogResult.No
+                                                             f.Close()
+                                                             DevExpress.XtraEditors.XtraMessageBox.Answer = odpoved
+                                                         End Sub)
+                            panel.BarButtonItemNovy.PerformClick()
+                            PuDennikTesty.Cakaj(Function() If(Not Application.OpenForms.OfType(Of EditDennik)().Any(), "zatvorene", Nothing))
+                        End Using
+                    End Sub)
+            End Using
+            Assert.Contains("Critical: Účet musí byť zadaný", pravidla)
+            Assert.True(otvoreny)
+            Using uow As New UnitOfWorkEcoSun(s.AppData)
+                Assert.Empty(New XPCollection(Of tDennikDoklad)(uow))
+                Assert.Empty(New XPCollection(Of tDennik)(uow))
+            End Using
+        End Using
+    End Sub
 End Class
