@@ -151,6 +151,7 @@ Public Class XapiAlerter
         If Not xa Is Nothing Then
             xa.XapiUser = XapiUser
             xa.XapiUserPassword = lAplikaciaData.Nastavenia.Global.CrmXapiHeslo
+            xa.Port = CInt(lAplikaciaData.Nastavenia.Global.CrmXapiPort)
         End If
     End Sub
     Private Function ValidaciaXAPI(ByVal klapka As Integer, ByVal XapiServer As String, ByVal XapiUser As String) As Boolean
