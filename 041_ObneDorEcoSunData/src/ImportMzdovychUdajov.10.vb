@@ -13,7 +13,7 @@ Imports Fw = ObneDor.Fw.Data
 Imports Ecosun = ObneDor.EcoSun
 Imports ObneDor.Fw.Base
 
-Imports System.Data.OleDb
+Imports VfpOleDb
 Imports ObneDor.EcoSun.DBF.Import
 Imports ObneDor.EcoSun.dbf
 

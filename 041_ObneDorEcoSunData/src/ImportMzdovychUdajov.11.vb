@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports VfpOleDb
 Imports DevExpress.Data.Filtering
 Imports ObneDor.Fw.Data
 Imports ObneDor.Fw.Base
@@ -53,7 +53,7 @@ Partial Public Class ImportMzdovychUdajov
             "left join cisel\cis_poi on cis_poi.poist = kmenvyp.m021 " + _
             "where kmenvyp.vsetko = .t.", lMesiac, lRok)
 
-            adapter = New System.Data.OleDb.OleDbDataAdapter(lSQL, lConnection)
+            adapter = New OleDbDataAdapter(lSQL, lConnection)
             ObneDorDSKmen = New DataSet()
             adapter.Fill(ObneDorDSKmen, "kmenvyp")
 

@@ -1,6 +1,6 @@
 Imports System
 Imports System.Data
-Imports System.Data.OleDb
+Imports VfpOleDb
 Imports System.Collections.Generic
 Imports System.Linq
 Imports system.Globalization

@@ -21,16 +21,16 @@ Partial Public Class ImportMzdovychUdajov
         Dim connstr = "Provider=VFPOLEDB.1;Data Source=" & lAdresaVfpCiselniky
 
         Dim sql As String = String.Empty
-        Dim komanda As OleDb.OleDbCommand
-        Using con As New OleDb.OleDbConnection(connstr)
+        Dim komanda As VfpOleDb.OleDbCommand
+        Using con As New VfpOleDb.OleDbConnection(connstr)
             con.Open()
             ' With Deleted Off the provider returns rows marked deleted too, and the query exposes
             ' the mark as del_zaznam.
-            komanda = New OleDb.OleDbCommand("Set Deleted Off", con)
+            komanda = New VfpOleDb.OleDbCommand("Set Deleted Off", con)
             komanda.ExecuteNonQuery()
 
             sql = String.Format("Select deleted() As del_zaznam, PORCISLO, DRUHY , KATEGO, POLOZKY, UCETMD, UCETDAL, TYP, HS, Stredis, deliths, POIST, zozakaz, cozakaz, POZNAMKA FROM {0}uctuj", lAdresaVfpCiselniky)
-            adapter = New OleDb.OleDbDataAdapter(sql, con)
+            adapter = New VfpOleDb.OleDbDataAdapter(sql, con)
             ObneDorDSKmen = New DataSet()
             adapter.Fill(ObneDorDSKmen, "uctuj")
             Dim tabulka As DataTable = ObneDorDSKmen.Tables("uctuj")
@@ -371,14 +371,14 @@ Partial Public Class ImportMzdovychUdajov
         Dim connstr = "Provider=VFPOLEDB.1;Data Source=" & lAdresaVfpCiselniky
 
         Dim sql As String = String.Empty
-        Dim komanda As OleDb.OleDbCommand
-        Using con As New OleDb.OleDbConnection(connstr)
+        Dim komanda As VfpOleDb.OleDbCommand
+        Using con As New VfpOleDb.OleDbConnection(connstr)
             con.Open()
-            komanda = New OleDb.OleDbCommand("Set Deleted Off", con)
+            komanda = New VfpOleDb.OleDbCommand("Set Deleted Off", con)
             komanda.ExecuteNonQuery()
 
             sql = String.Format("Select deleted() As del_zaznam, kod As kod, nazov As nazov, kateg As kateg FROM {0}funk", lAdresaVfpCiselniky)
-            adapter = New OleDb.OleDbDataAdapter(sql, con)
+            adapter = New VfpOleDb.OleDbDataAdapter(sql, con)
             ObneDorDSKmen = New DataSet()
             adapter.Fill(ObneDorDSKmen, "funk")
             Dim tabulka As DataTable = ObneDorDSKmen.Tables("funk")

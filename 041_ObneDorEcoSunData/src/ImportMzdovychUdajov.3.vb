@@ -1,5 +1,5 @@
 Imports System.Data
-Imports System.Data.OleDb
+Imports VfpOleDb
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Data
 Imports DevExpress.Xpo

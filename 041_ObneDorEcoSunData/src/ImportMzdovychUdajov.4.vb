@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports VfpOleDb
 Imports ObneDor.Fw.Base
 Imports System.Data.Linq
 Imports System.Security.Cryptography

@@ -1,7 +1,7 @@
 Imports DevExpress.Spreadsheet
 Imports DevExpress.Data.Filtering
 Imports Microsoft.Office.Interop
-Imports System.Data.OleDb
+Imports VfpOleDb
 Imports System.Runtime.InteropServices
 Imports ObneDor.Fw.Data.XPBaseObjectSun
 Imports ObneDor.Fw.Data

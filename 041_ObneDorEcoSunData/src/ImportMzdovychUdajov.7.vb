@@ -1,5 +1,5 @@
 Imports System.IO
-Imports System.Data.OleDb
+Imports VfpOleDb
 Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
 Imports ObneDor.Fw.Base

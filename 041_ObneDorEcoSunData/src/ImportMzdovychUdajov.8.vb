@@ -1,7 +1,7 @@
 Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
 Imports ObneDor.Fw.Data
-Imports System.Data.OleDb
+Imports VfpOleDb
 
 
 Partial Public Class ImportMzdovychUdajov

@@ -2,7 +2,7 @@ Imports System.Xml
 Imports ObneDor.Fw.Data
 Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
-Imports System.Data.OleDb
+Imports VfpOleDb
 Imports System.Data.SqlClient
 Imports System.Xml.Serialization
 Imports ObneDor.Fw.Base
