@@ -299,7 +299,7 @@ namespace DevExpress.XtraLayout
         public TabbedGroupPageCollection TabPages { get; }
         LayoutGroup selected;
         // A page not yet among TabPages (the designer selects it before TabPages.AddRange) is only remembered: no page change is raised.
-        public LayoutGroup SelectedTabPage { get => selected ?? TabPages[0]; set { if (value != null && TabPages.IndexOf(value) < 0) { selected = value; return; } var prev = SelectedTabPage; if (prev == value) return; var c = new LayoutTabPageChangingEventArgs(prev, value); SelectedPageChanging?.Invoke(this, c); if (c.Cancel) return; selected = value; Owner?.RequestLayout(); SelectedPageChanged?.Invoke(this, new LayoutTabPageChangedEventArgs(prev, value)); } }
+        public LayoutGroup SelectedTabPage { get => selected ?? TabPages[0]; set { if (value != null && TabPages.IndexOf(value) < 0) { selected = value; return; } var prev = SelectedTabPage; if (prev == value) return; var c = new LayoutTabPageChangingEventArgs(prev, value); SelectedPageChanging?.Invoke(this, c); if (c.Cancel) return; selected = value; Owner?.RequestLayout(); SelectedPageChanged?.Invoke(this, new LayoutTabPageChangedEventArgs(prev, value)); value?.ZobrazenaStranka(); } }
         public int SelectedTabPageIndex { get => TabPages.IndexOf(SelectedTabPage); set => SelectedTabPage = TabPages[value]; }
         public override bool IsGroup => true;
         public AppearanceObject AppearanceTabPage2 { get; } = new AppearanceObject();

@@ -1,7 +1,8 @@
 // Stands in for the PDF document API's form-data import (DevExpress.Pdf.PdfDocumentProcessor.Import with
 // PdfFormDataFormat; 014 ExportToFDF merges an FDF file into a PDF template). The FDF file's field names and values
-// (/T and /V) are read and kept in FormData; writing them into the template's form fields needs a PDF editor that
-// this machine's packages do not give, so SaveDocument writes the template as loaded.
+// (/T and /V; a text string that starts with the byte order mark FE FF is UTF-16BE, as 041 FdfHelperPAM writes values)
+// are read and kept in FormData; writing them into the template's form fields needs a PDF editor that this machine's
+// packages do not give, so SaveDocument writes the template as loaded.
 using System.Collections.Generic;
 using System.IO;
 using System.Text;
@@ -23,7 +24,7 @@ namespace DevExpress.Pdf
             if (format == PdfFormDataFormat.Fdf)
             {
                 foreach (Match m in Regex.Matches(text, @"/T\s*\((?<t>(?:\\.|[^\\)])*)\)\s*/V\s*(?:\((?<v>(?:\\.|[^\\)])*)\)|/(?<n>[^\s/>]+))"))
-                    FormData[Unescape(m.Groups["t"].Value)] = m.Groups["v"].Success ? Unescape(m.Groups["v"].Value) : m.Groups["n"].Value;
+                    FormData[Unescape(m.Groups["t"].Value)] = m.Groups["v"].Success ? Text(Unescape(m.Groups["v"].Value)) : m.Groups["n"].Value;
             }
             else if (format == PdfFormDataFormat.Xfdf)
             {
@@ -31,6 +32,8 @@ namespace DevExpress.Pdf
                     FormData[m.Groups["t"].Value] = System.Net.WebUtility.HtmlDecode(m.Groups["v"].Value);
             }
         }
+
+        static string Text(string s) => s.StartsWith("\u00FE\u00FF") ? Encoding.BigEndianUnicode.GetString(Encoding.GetEncoding("iso-8859-1").GetBytes(s.Substring(2))) : s;
 
         static string Unescape(string s) => Regex.Replace(s, @"\\(.)", m => m.Groups[1].Value == "n" ? "\n" : m.Groups[1].Value == "r" ? "\r" : m.Groups[1].Value);
     }

@@ -13,7 +13,13 @@ Public Class ExportToFdfMelvavel
         If sourceObject Is Nothing Then Return
         For Each lVlastnost In sourceObject.GetType().GetProperties()
             If Not lVlastnost.CanRead OrElse lVlastnost.GetIndexParameters().Length > 0 Then Continue For
-            Dim lHodnota As Object = lVlastnost.GetValue(sourceObject)
+            ' A property that reads the program's settings rather than the record (XpoEcoSun.VlastnaOrganizacia) may fail: no field takes it.
+            Dim lHodnota As Object
+            Try
+                lHodnota = lVlastnost.GetValue(sourceObject)
+            Catch
+                Continue For
+            End Try
             If TypeOf lHodnota Is Date Then
                 AddDateToDictionary(lVlastnost.Name, CDate(lHodnota))
             ElseIf TypeOf lHodnota Is tOsoba Then
