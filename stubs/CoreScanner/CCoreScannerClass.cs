@@ -1,8 +1,8 @@
 // Stand-in for CoreScanner.CCoreScannerClass, the Zebra scanner SDK's COM class: a session with the scanner service
 // (Open/Close), commands sent as XML to a scanner by its ID (ExecCommand) and the BarcodeEvent a scanned label raises.
-// No scanner or scale is attached here: opening and closing the session succeed, registering for events (opcode 1001)
-// succeeds, and a command addressed to a scanner gets the status "no such scanner" with no output, so a weight read
-// gives nothing and no barcode event is ever raised.
+// Opening and closing the session succeed, registering for events (opcode 1001) succeeds; a command addressed to a
+// scanner that is not attached (AttachedScales) gets the status "no such scanner" with no output. No barcode event is
+// ever raised.
 using System;
 using System.Text.RegularExpressions;
 
@@ -18,6 +18,8 @@ namespace CoreScanner
         public const int StatusNoScanner = 10;
         /// <summary>Opcode that registers the session for events.</summary>
         public const int OpcodeRegisterForEvents = 1001;
+        /// <summary>Opcode that reads a scanner scale's weight.</summary>
+        public const int OpcodeReadWeight = 7000;
 
         bool otvorene;
 
@@ -40,8 +42,13 @@ namespace CoreScanner
             outXml = string.Empty;
             if (!otvorene) { status = StatusNoScanner; return; }
             if (opcode == OpcodeRegisterForEvents) { status = StatusSuccess; return; }
-            // Every other command names a scanner (<scannerID>); none is attached.
-            status = Regex.IsMatch(inXml ?? "", "<scannerID>") ? StatusNoScanner : StatusSuccess;
+            // Every other command names a scanner (<scannerID>): one attached (AttachedScales) answers it.
+            var id = Regex.Match(inXml ?? "", "<scannerID>(\\d+)</scannerID>");
+            if (!id.Success) { status = Regex.IsMatch(inXml ?? "", "<scannerID>") ? StatusNoScanner : StatusSuccess; return; }
+            if (!AttachedScales.TryGet(int.Parse(id.Groups[1].Value), out decimal kg)) { status = StatusNoScanner; return; }
+            status = StatusSuccess;
+            if (opcode == OpcodeReadWeight)
+                outXml = "<outArgs><scannerID>" + id.Groups[1].Value + "</scannerID><arg-xml><weight>" + kg.ToString("0.000", System.Globalization.CultureInfo.InvariantCulture) + "</weight></arg-xml></outArgs>";
         }
 
         /// <summary>Raised for a scanned label; nothing raises it here, as no scanner is attached.</summary>
