@@ -8,7 +8,7 @@ using Newtonsoft.Json.Linq;
 
 namespace WebServers.StandIn
 {
-    public class GoogleServer : IHttpHost
+    public partial class GoogleServer : IHttpHost
     {
         private readonly object _lock = new object();
         private readonly Dictionary<string, (string Email, string Name)> _refresh = new Dictionary<string, (string, string)>();
@@ -57,6 +57,7 @@ namespace WebServers.StandIn
                         return HttpResponse.Json(401, "{\"error\":{\"code\":401,\"message\":\"Invalid Credentials\"}}");
                     return HttpResponse.Json(200, new JObject { ["email"] = acc.Email, ["name"] = acc.Name }.ToString());
                 }
+                if (r.Host == "www.googleapis.com" && path.StartsWith("/calendar/v3/")) return Calendar(r, path, query);
                 return HttpResponse.Json(404, "{\"error\":{\"code\":404}}");
             }
         }
