@@ -57,7 +57,7 @@ Public Class CrmKalendarOknaTesty
     End Sub
 
     ''' <summary>The user clicks the day in the calendar's date navigator.</summary>
-    Private Shared Sub VyberDen(kalendar As Form, den As Date)
+    Friend Shared Sub VyberDen(kalendar As Form, den As Date)
         Dim navigator = DirectCast(kalendar.Controls.Find("BDateNavigator1", True).First(), MonthCalendar)
         navigator.SetDate(den)
         GetType(MonthCalendar).GetMethod("OnDateSelected", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(navigator, {New DateRangeEventArgs(den, den)})
@@ -65,7 +65,7 @@ Public Class CrmKalendarOknaTesty
     End Sub
 
     ''' <summary>An item of the calendar panel's bar (the designer keeps them Friend to 036).</summary>
-    Private Shared Function PolozkaKalendara(kalendar As Form, meno As String) As DevExpress.XtraBars.BarItem
+    Friend Shared Function PolozkaKalendara(kalendar As Form, meno As String) As DevExpress.XtraBars.BarItem
         Dim panel = kalendar.Controls.Find("UPanelKalendar1", True).First()
         Return DirectCast(GetType(uPanelKalendar).GetProperty(meno, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(panel), DevExpress.XtraBars.BarItem)
     End Function
