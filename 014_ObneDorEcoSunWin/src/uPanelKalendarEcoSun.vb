@@ -805,7 +805,7 @@ Partial Public Class uPanelKalendarEcoSun
                 ZapamatajPripomienkuSchedulera(appointment)
             Next
         Else
-            UpravUlohu(e)
+            UpravUlohu(e, True)
 
 
             AppointmentSave(calendarUOW, BSchedulerStorageUloha1, e, 0)
@@ -896,10 +896,10 @@ Partial Public Class uPanelKalendarEcoSun
 
     ''' <summary>
     ''' Throws when the Id is not a non-empty Guid, when no task backs the appointment, or when the
-    ''' task is disposed, belongs to another session, has a different Oid, is deleted or is new.
-    ''' Such an appointment must not be saved as an existing task.
+    ''' task is disposed, belongs to another session, has a different Oid, is deleted or, unless the
+    ''' appointment was just inserted, is new. Such an appointment must not be saved as an existing task.
     ''' </summary>
-    Private Function DajExistujucuUlohuZAppointment(apt As Appointment) As tUloha
+    Private Function DajExistujucuUlohuZAppointment(apt As Appointment, Optional vlozena As Boolean = False) As tUloha
         Dim uid As Guid
         Dim oidParsovaty = apt IsNot Nothing AndAlso Guid.TryParse(Convert.ToString(apt.Id), uid)
         If Not oidParsovaty OrElse uid = Guid.Empty Then Throw New Exception(
@@ -910,7 +910,7 @@ Partial Public Class uPanelKalendarEcoSun
         If uloha Is Nothing Then Throw New Exception(
             String.Format(My.Resources.Pro_uPanelKalendarEcoSun_0UlohaZKalendaraNeexistujeVDatabazeOid1,
                           GlobalDataError.VlastneErrory.ZobrazPozorNamiestoErrorASchovajStacktrace, uid))
-        If uloha.IsDisposed OrElse Not ReferenceEquals(uloha.Session, calendarUOW) OrElse uloha.Oid <> uid OrElse uloha.IsDeleted OrElse calendarUOW.IsNewObject(uloha) Then Throw New Exception(
+        If uloha.IsDisposed OrElse Not ReferenceEquals(uloha.Session, calendarUOW) OrElse uloha.Oid <> uid OrElse uloha.IsDeleted OrElse (Not vlozena AndAlso calendarUOW.IsNewObject(uloha)) Then Throw New Exception(
             String.Format(My.Resources.Pro_uPanelKalendarEcoSun_0KalendarSaPokusilUlozitExistujucuUlohuAkoNovyZaznam,
                           GlobalDataError.VlastneErrory.ZobrazPozorNamiestoErrorASchovajStacktrace, uid))
 
@@ -921,12 +921,12 @@ Partial Public Class uPanelKalendarEcoSun
     ''' If any appointment does not map to an existing task of the current unit of work, the data
     ''' source is rebuilt and the exception is rethrown. The save does not continue.
     ''' </summary>
-    Private Function OverZdrojeUloh(e As PersistentObjectsEventArgs) As List(Of Tuple(Of Appointment, tUloha))
+    Private Function OverZdrojeUloh(e As PersistentObjectsEventArgs, Optional vlozene As Boolean = False) As List(Of Tuple(Of Appointment, tUloha))
         Dim result = New List(Of Tuple(Of Appointment, tUloha))
 
         Try
             For Each apt As Appointment In e.Objects
-                result.Add(Tuple.Create(apt, DajExistujucuUlohuZAppointment(apt)))
+                result.Add(Tuple.Create(apt, DajExistujucuUlohuZAppointment(apt, vlozene)))
             Next
         Catch
             DataSourceReinicializacia()
@@ -936,10 +936,10 @@ Partial Public Class uPanelKalendarEcoSun
         Return result
     End Function
 
-    Private Sub UpravUlohu(e As PersistentObjectsEventArgs)
+    Private Sub UpravUlohu(e As PersistentObjectsEventArgs, Optional vlozene As Boolean = False)
         Dim uloha As tUloha
 
-        Dim ulohy = OverZdrojeUloh(e)
+        Dim ulohy = OverZdrojeUloh(e, vlozene)
         For Each queryResult As Tuple(Of Appointment, tUloha) In ulohy
             Dim apt = queryResult.Item1
             uloha = queryResult.Item2

@@ -16,7 +16,7 @@ Public Class CrmGoogleKalendarTesty
     ''' CrmKalendarOknaTesty enters it, then the Google button and Synchronizovať. Google holds the meeting, tied to its
     ''' task; the event comes in as the user's calendar task, tied back to the event.
     ''' </summary>
-    <Fact(Skip:="unfinished: after the settings page the run stops in the main window (see the s23-g3 report)")>
+    <Fact>
     Public Sub GoogleKalendar_Synchronizacia_SchodzkaIdeDoGoogleAUdalostDoKalendara()
         Dim den As Date = Date.Today.AddDays(9)
         Dim google As New GoogleServer()
@@ -69,7 +69,8 @@ Public Class CrmGoogleKalendarTesty
                             Using KedSaOtvori(Of SynchronizaciaGoogle)(
                                 Sub(f)
                                     Dim pocet = s.Hlasky.Count
-                                    Prvok(Of Button)(f, "cmdSync").PerformClick()
+                                    ' A sync that fails would leave this modal dialog open: its error is read with the messages.
+                                    Try : Prvok(Of Button)(f, "cmdSync").PerformClick() : Catch ex As Exception : hlasky.Add(ex.ToString()) : End Try
                                     hlasky.AddRange(s.Hlasky.Skip(pocet))
                                     Prvok(Of Button)(f, "cmdZrusit").PerformClick()
                                 End Sub)
@@ -84,7 +85,7 @@ Public Class CrmGoogleKalendarTesty
                 Environment.SetEnvironmentVariable("XDG_DATA_HOME", povodnyData)
             End Try
             Assert.Equal("Obchod", s.AppData.Nastavenia.Uzivatel.GmailKalendar)
-            Assert.Contains(hlasky, Function(h) h.StartsWith("Synchroniz"))
+            Assert.Contains(hlasky, Function(h) h.EndsWith("SynchronizaciaUkoncena"))
             Dim udalosti = google.Events(kalendarId)
             Using uow As New UnitOfWorkEcoSun(s.AppData)
                 Dim ulohy = New XPCollection(Of tUloha)(uow)

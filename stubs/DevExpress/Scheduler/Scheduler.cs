@@ -163,14 +163,25 @@ namespace DevExpress.XtraScheduler
         public void Add(T item)
         {
             if (Inserting != null && !Inserting(item)) return;
-            if (dataSource is IBindingList bl && bl.AllowNew) { var rec = bl.AddNew(); ToRecord(item, rec); (rec as IEditableObject)?.EndEdit(); }
-            objects.Add(item); Attach(item); Inserted?.Invoke(new List<T> { item });
+            if (UpdateLock > 0) { objects.Add(item); Attach(item); pending.Add(item); return; }
+            Insert(item);
         }
+        void Insert(T item)
+        {
+            if (dataSource is IBindingList bl && bl.AllowNew) { var rec = bl.AddNew(); ToRecord(item, rec); (rec as IEditableObject)?.EndEdit(); }
+            if (!objects.Contains(item)) { objects.Add(item); Attach(item); }
+            Inserted?.Invoke(new List<T> { item });
+        }
+        /// <summary>While the storage is locked (BeginUpdate), added objects get their records at EndUpdate, with the values set meanwhile.</summary>
+        internal int UpdateLock;
+        readonly List<T> pending = new List<T>();
+        internal void AddPending() { var l = pending.ToList(); pending.Clear(); foreach (var i in l) if (objects.Contains(i)) Insert(i); }
         internal virtual void Attach(T item) { }
         protected virtual void ToRecord(T item, object record) { }
         protected static void Set(object rec, string member, object value)
         {
-            if (rec == null || string.IsNullOrEmpty(member) || member.Contains("!") || member.Contains(".")) return;
+            if (rec == null || string.IsNullOrEmpty(member) || member.Contains(".")) return;
+            if (member.Contains("!")) member = member.Substring(0, member.IndexOf('!'));
             var p = TypeDescriptor.GetProperties(rec).Find(member, true);
             if (p == null || p.IsReadOnly) return;
             var t = Nullable.GetUnderlyingType(p.PropertyType) ?? p.PropertyType;
@@ -250,6 +261,7 @@ namespace DevExpress.XtraScheduler
             Set(r, Mappings.ReminderInfo, ReminderCollectionXmlPersistenceHelper.CreateSaveInstance(a).ToXml());
             if (a.ResourceId != null && a.ResourceId != ResourceEmpty.Id) Set(r, Mappings.ResourceId, a.ResourceId);
             foreach (var m in CustomFieldMappings) Set(r, m.Member, a.CustomFields[m.Name]);
+            a.Id = Get(r, Mappings.AppointmentId) ?? a.Id;
         }
         protected override Appointment FromRecord(object r)
         {
@@ -312,8 +324,20 @@ namespace DevExpress.XtraScheduler
         public void RefreshData() { Appointments.Load(); Resources.Load(); DataRefreshed?.Invoke(this, EventArgs.Empty); }
         public void BeginInit() { }
         public void EndInit() { }
-        public void BeginUpdate() { }
-        public void EndUpdate() { }
+        /// <summary>Locks the storage: appointments added or edited until the last EndUpdate go into their records then.</summary>
+        public void BeginUpdate() { if (Appointments.UpdateLock++ == 0) snapshot = Appointments.Items.ToDictionary(a => a, Values); }
+        /// <summary>The last EndUpdate makes the records of the added appointments (AppointmentsInserted), then writes back each appointment edited meanwhile (AppointmentsChanged).</summary>
+        public void EndUpdate()
+        {
+            if (Appointments.UpdateLock == 0 || --Appointments.UpdateLock > 0) return;
+            var changed = snapshot.Where(p => Appointments.Items.Contains(p.Key) && Values(p.Key) != p.Value).Select(p => p.Key).ToList(); snapshot = null;
+            foreach (var a in changed) Appointments.WriteBack(a);
+            Appointments.AddPending();
+            if (changed.Count > 0) OnAppointmentsChanged(changed);
+        }
+        Dictionary<Appointment, string> snapshot;
+        static string Values(Appointment a) => string.Join("\u0001", new object[] { a.Start, a.End, a.Subject, a.Description, a.Location, a.AllDay, a.ResourceId, a.LabelKey, a.StatusKey, a.HasReminder }
+            .Concat(a.CustomFields.Select(f => f.Key + "=" + f.Value)));
     }
 
     // ---- views ----
