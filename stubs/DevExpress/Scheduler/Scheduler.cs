@@ -192,7 +192,9 @@ namespace DevExpress.XtraScheduler
                 else if (!t.IsValueType) { var o = FindRecord(rec, t, value); if (o == null) return; value = o; }
                 else return;
             }
-            p.SetValue(rec, value ?? (p.PropertyType.IsValueType && Nullable.GetUnderlyingType(p.PropertyType) == null ? Activator.CreateInstance(p.PropertyType) : null));
+            // No value (a custom field a new appointment lacks, as its Oid) leaves a member that can hold none as it is.
+            if (value == null && p.PropertyType.IsValueType && Nullable.GetUnderlyingType(p.PropertyType) == null) return;
+            p.SetValue(rec, value);
         }
         /// <summary>A persistent object of type t with key value key, from the record's session.</summary>
         static object FindRecord(object rec, Type t, object key)
@@ -261,7 +263,7 @@ namespace DevExpress.XtraScheduler
             Set(r, Mappings.ReminderInfo, ReminderCollectionXmlPersistenceHelper.CreateSaveInstance(a).ToXml());
             if (a.ResourceId != null && a.ResourceId != ResourceEmpty.Id) Set(r, Mappings.ResourceId, a.ResourceId);
             foreach (var m in CustomFieldMappings) Set(r, m.Member, a.CustomFields[m.Name]);
-            a.Id = Get(r, Mappings.AppointmentId) ?? a.Id;
+            if (a.Id == null) a.Id = Get(r, Mappings.AppointmentId);
         }
         protected override Appointment FromRecord(object r)
         {
