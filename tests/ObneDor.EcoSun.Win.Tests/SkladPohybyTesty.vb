@@ -56,12 +56,12 @@ Public Class SkladPohybyTesty
     End Sub
 
     ''' <summary>The document type of the movement, as the year's set-up of a new database gives it (150-00, 250-00).</summary>
-    Private Shared Function Typ(uow As UnitOfWorkEcoSun, tpoh As eTpoh) As tDokladTyp
+    Friend Shared Function Typ(uow As UnitOfWorkEcoSun, tpoh As eTpoh) As tDokladTyp
         Return New XPQuery(Of tDokladTyp)(uow).First(Function(d) d.TypPohybu.Tpoh = tpoh AndAlso Not d.Neplatny)
     End Function
 
     ''' <summary>The trade module with its stock agenda on and its rights given, as FenrevelOknaTesty does.</summary>
-    Private Shared Sub ZapniSklad(s As EcoSunStart)
+    Friend Shared Sub ZapniSklad(s As EcoSunStart)
         s.AppData.SpolocneAppData.Moduly.Fenrevel = True
         s.AppData.Nastavenia.Global.FenrevelModulySklad = True
         OasisOpravnenia.VytvorCiselnikOpravneni(s.AppData)
