@@ -103,6 +103,8 @@ Partial Public Class Cesty
         Data
         AppDataSablony
         AppDefDir
+        ' The reminders' RTF templates (041 SaldoUpomienky) lie where the mail merge reads its templates (AppDefDir).
+        _SablonyRtf = AppDefDir
         Temp
         Sablony
         Exe
@@ -135,7 +137,6 @@ Partial Public Class Cesty
         DEFAULT_EXPORT
         NapovedaDir
         SablonyDoklady
-        _SablonyRtf
         ZBvstup
         DOD_tExport
         ReportFiles

@@ -1189,12 +1189,12 @@ Public Enum eTypUpomienky
     Pravnik = 3
     <System.ComponentModel.Description("Upomienka podľa zákaziek")>
     PodlaZakaziek = 4
-    ' r5c: reminder kinds SaldoUpomienkyForm (014) offers
-    Uhrada = 5
-    ZmierS3SKlamou = 6
-    PratelskyZmier = 7
-    Vypoved = 8
-    VyzvaNaUhradu = 9
+    ' The names SaldoUpomienkyForm (014) gives the same five kinds, in the same order (its list position is the kind)
+    Uhrada = Prva
+    ZmierS3SKlamou = Druha
+    PratelskyZmier = PokusZmier
+    Vypoved = Pravnik
+    VyzvaNaUhradu = PodlaZakaziek
 End Enum
 
 Public Enum eTypPreVykazSD

@@ -44,7 +44,8 @@ namespace DevExpress.Xpo
         public XPClassInfo ObjectClassInfo { get; protected set; }
         public Type ObjectType => ObjectClassInfo?.ClassType;
         public XPDictionary Dictionary => Session?.Dictionary;
-        public CriteriaOperator Criteria { get => criteria; set { criteria = value; loaded = false; } }
+        // Changed on a loaded collection, XPO empties it and tells its binding (a grid over it loads it again with the new criteria).
+        public CriteriaOperator Criteria { get => criteria; set { var bol = loaded; criteria = value; loaded = false; if (bol) ListChanged?.Invoke(this, new ListChangedEventArgs(ListChangedType.Reset, -1)); } }
         public string CriteriaString { get => CriteriaOperator.ToString(criteria); set => Criteria = CriteriaOperator.Parse(value); }
         /// <summary>A filter applied to the loaded objects in memory.</summary>
         public CriteriaOperator Filter { get => filter; set { filter = value; } }
