@@ -157,8 +157,8 @@ Partial Public Class tDennik : Inherits tDennikBase
         MyBase.new(session)
         NekontrolovatCiBolGenerovany = False
 
-        ' Each new instance registers its own tDennikValidator.
-        PridajValidator(New tDennikValidator)
+        ' The journal line's rules (the base line rules with the commit, delete and saldo ones), shared by all lines.
+        InitValidator(PridajValidator(New tDennikValidator))
     End Sub
     <Association("dennik-doklad")>
     Public Property DennikDoklad As tDennikDoklad
