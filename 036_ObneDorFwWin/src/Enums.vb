@@ -61,9 +61,9 @@ Public Enum enumFunkcieOkna
     ImportSomi = 10
     ImportBWSoft = 30
     ImportSTEP = 40
-    ' Names other files use for the imports above; no function (Nic, Default) has a value of its own.
+    ' Names other files use for the imports above; Nic (the PAM menu's JRS import sets it) is the JRS import, Default has a value of its own.
     ImportStepMzdy = ImportSTEP
-    <Global.System.ComponentModel.Browsable(False)> Nic = 100
+    <Global.System.ComponentModel.Browsable(False)> Nic = ImportJRS
     ImportSoMi1 = ImportSomi
     ImportDbfStepSoftware = ImportSTEP
     <Global.System.ComponentModel.Browsable(False)> [Default] = 101

@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports VfpOleDb
 Imports DevExpress.Data
 Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
@@ -49,7 +49,7 @@ Partial Public Class ImportJRS
 
             Dim datum As Date = New Date(AplikaciaData.ROT.AppRok.Rok, AplikaciaData.ROT.Obdobie, 1)
 
-            adapter = New System.Data.OleDb.OleDbDataAdapter(querystring, konekcia)
+            adapter = New OleDbDataAdapter(querystring, konekcia)
 
             JRSKmen = New System.Data.DataSet()
 

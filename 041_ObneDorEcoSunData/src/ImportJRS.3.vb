@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports VfpOleDb
 Imports System.Globalization
 Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo

@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports VfpOleDb
 Imports ObneDor.Fw.Base
 Imports System.Data.SqlClient
 Imports ObneDor.Fw.Data
@@ -41,7 +41,7 @@ Partial Public Class ImportJRS
 
             Dim lDatumSpracScmzd = New Date(AplikaciaData.ROT.AppRok.Rok, AplikaciaData.ROT.Obdobie, 1)
 
-            Me.adapter = New OleDb.OleDbDataAdapter(lSql, Con)
+            Me.adapter = New OleDbDataAdapter(lSql, Con)
             Me.JRSKmen = New System.Data.DataSet()
 
             Me.adapter.Fill(Me.JRSKmen, SuborAdresa)
@@ -153,7 +153,7 @@ Partial Public Class ImportJRS
 
             Dim lDatumSpracScmzd = New Date(AplikaciaData.ROT.AppRok.Rok, AplikaciaData.ROT.Obdobie, 1)
 
-            Me.adapter = New OleDb.OleDbDataAdapter(lSql, Con)
+            Me.adapter = New OleDbDataAdapter(lSql, Con)
             Me.JRSKmen = New System.Data.DataSet()
 
             Me.adapter.Fill(Me.JRSKmen, SuborAdresa)

@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports VfpOleDb
 Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraEditors
 Imports ObneDor.EcoSun.Dbf.Import

@@ -14,19 +14,19 @@ Partial Public Class ImportJRS
         If Not My.Computer.FileSystem.FileExists(Lokality & subor) Then Exit Sub
         Dim connectionString As String = "Provider=VFPOLEDB.1;Data Source=" & Lokality
         Dim sql As String = String.Empty
-        Using oleDbConnection As New System.Data.OleDb.OleDbConnection(connectionString)
+        Using oleDbConnection As New VfpOleDb.OleDbConnection(connectionString)
             oleDbConnection.Open()
             ' Set Deleted Off makes Visual FoxPro return records marked for deletion as well,
             ' so deleted() can report that mark per row in del_zaznam.
-            Dim cmd As New System.Data.OleDb.OleDbCommand("Set Deleted Off", oleDbConnection)
+            Dim cmd As New VfpOleDb.OleDbCommand("Set Deleted Off", oleDbConnection)
             cmd.ExecuteNonQuery()
-            Dim cmdNullOn As New System.Data.OleDb.OleDbCommand("Set Null On", oleDbConnection)
+            Dim cmdNullOn As New VfpOleDb.OleDbCommand("Set Null On", oleDbConnection)
             cmdNullOn.ExecuteNonQuery()
             ' The table name is written as a full path. The connection's Data Source only
             ' names the folder, which the provider opens as a set of free tables.
             sql = String.Format("SELECT deleted() as del_zaznam, osoba as osc, rodne_c as rodcislo FROM {0}{1}", Lokality, subor)
             Dim mesacKumulativneObdobie As New Date(AplikaciaData.ROT.AppRok.Rok, AplikaciaData.ROT.Obdobie, 1)
-            adapter = New System.Data.OleDb.OleDbDataAdapter(sql, oleDbConnection)
+            adapter = New VfpOleDb.OleDbDataAdapter(sql, oleDbConnection)
             JRSKmen = New DataSet()
             adapter.Fill(JRSKmen, subor)
             Dim dtKmen As DataTable = JRSKmen.Tables(subor)
@@ -93,12 +93,12 @@ Partial Public Class ImportJRS
         If Not My.Computer.FileSystem.FileExists(Lokality & subor) Then Exit Sub
         Dim connectionString As String = "Provider=VFPOLEDB.1;Data Source=" & Lokality
         Dim sql As String = String.Empty
-        Using oleDbConnection As New System.Data.OleDb.OleDbConnection(connectionString)
+        Using oleDbConnection As New VfpOleDb.OleDbConnection(connectionString)
             oleDbConnection.Open()
-            Dim cmd As New System.Data.OleDb.OleDbCommand("Set Deleted Off", oleDbConnection)
+            Dim cmd As New VfpOleDb.OleDbCommand("Set Deleted Off", oleDbConnection)
             cmd.ExecuteNonQuery()
             sql = String.Format("SELECT deleted() as del_zaznam, stredis as hs, nazov as nazov FROM {0}{1}", Lokality, subor)
-            adapter = New System.Data.OleDb.OleDbDataAdapter(sql, oleDbConnection)
+            adapter = New VfpOleDb.OleDbDataAdapter(sql, oleDbConnection)
             Dim ds As New DataSet()
             adapter.Fill(ds, subor)
             Dim dt As DataTable = ds.Tables(subor)
@@ -114,12 +114,12 @@ Partial Public Class ImportJRS
         If Not My.Computer.FileSystem.FileExists(Lokality & subor) Then Exit Sub
         Dim connectionString As String = "Provider=VFPOLEDB.1;Data Source=" & Lokality
         Dim sql As String = String.Empty
-        Using oleDbConnection As New System.Data.OleDb.OleDbConnection(connectionString)
+        Using oleDbConnection As New VfpOleDb.OleDbConnection(connectionString)
             oleDbConnection.Open()
-            Dim cmd As New System.Data.OleDb.OleDbCommand("Set Deleted Off", oleDbConnection)
+            Dim cmd As New VfpOleDb.OleDbCommand("Set Deleted Off", oleDbConnection)
             cmd.ExecuteNonQuery()
             sql = String.Format("SELECT deleted() as del_zaznam, funkcia as funkcia, nazov as nazov FROM {0}{1}", Lokality, subor)
-            adapter = New System.Data.OleDb.OleDbDataAdapter(sql, oleDbConnection)
+            adapter = New VfpOleDb.OleDbDataAdapter(sql, oleDbConnection)
             Dim ds As New DataSet()
             adapter.Fill(ds, subor)
             Dim dt As DataTable = ds.Tables(subor)
@@ -159,12 +159,12 @@ Partial Public Class ImportJRS
         If Not My.Computer.FileSystem.FileExists(Lokality & subor) Then Exit Sub
         Dim connectionString As String = "Provider=VFPOLEDB.1;Data Source=" & Lokality
         Dim sql As String = String.Empty
-        Using oleDbConnection As New System.Data.OleDb.OleDbConnection(connectionString)
+        Using oleDbConnection As New VfpOleDb.OleDbConnection(connectionString)
             oleDbConnection.Open()
-            Dim cmd As New System.Data.OleDb.OleDbCommand("Set Deleted Off", oleDbConnection)
+            Dim cmd As New VfpOleDb.OleDbCommand("Set Deleted Off", oleDbConnection)
             cmd.ExecuteNonQuery()
             sql = String.Format("SELECT deleted() as del_zaznam, stredisk as hs, nazov as nazov FROM {0}{1}", Lokality, subor)
-            adapter = New System.Data.OleDb.OleDbDataAdapter(sql, oleDbConnection)
+            adapter = New VfpOleDb.OleDbDataAdapter(sql, oleDbConnection)
             Dim ds As New DataSet()
             adapter.Fill(ds, subor)
             Dim dt As DataTable = ds.Tables(subor)
@@ -181,12 +181,12 @@ Partial Public Class ImportJRS
         If Not My.Computer.FileSystem.FileExists(Lokality & subor) Then Exit Sub
         Dim connectionString As String = "Provider=VFPOLEDB.1;Data Source=" & Lokality
         Dim sql As String = String.Empty
-        Using oleDbConnection As New System.Data.OleDb.OleDbConnection(connectionString)
+        Using oleDbConnection As New VfpOleDb.OleDbConnection(connectionString)
             oleDbConnection.Open()
-            Dim cmd As New System.Data.OleDb.OleDbCommand("Set Deleted Off", oleDbConnection)
+            Dim cmd As New VfpOleDb.OleDbCommand("Set Deleted Off", oleDbConnection)
             cmd.ExecuteNonQuery()
             sql = String.Format("SELECT deleted() as del_zaznam, funkcia as funkcia, nazov as nazov FROM {0}{1}", Lokality, subor)
-            adapter = New System.Data.OleDb.OleDbDataAdapter(sql, oleDbConnection)
+            adapter = New VfpOleDb.OleDbDataAdapter(sql, oleDbConnection)
             Dim ds As New DataSet()
             adapter.Fill(ds, subor)
             Dim dt As DataTable = ds.Tables(subor)
@@ -240,11 +240,11 @@ Partial Public Class ImportJRS
         If Not My.Computer.FileSystem.FileExists(Lokality & subor) Then Exit Sub
         Dim connectionString As String = "Provider=VFPOLEDB.1;Data Source=" & Lokality
         Dim sql As String = String.Empty
-        Using oleDbConnection As New System.Data.OleDb.OleDbConnection(connectionString)
+        Using oleDbConnection As New VfpOleDb.OleDbConnection(connectionString)
             oleDbConnection.Open()
-            Dim cmd As New System.Data.OleDb.OleDbCommand("Set Deleted Off", oleDbConnection)
+            Dim cmd As New VfpOleDb.OleDbCommand("Set Deleted Off", oleDbConnection)
             cmd.ExecuteNonQuery()
-            Dim cmdNullOn As New System.Data.OleDb.OleDbCommand("Set Null On", oleDbConnection)
+            Dim cmdNullOn As New VfpOleDb.OleDbCommand("Set Null On", oleDbConnection)
             Dim obdobie As Integer = AplikaciaData.ROT.Obdobie
             Dim rok As Integer = AplikaciaData.ROT.AppRok.Rok.ToInteger()
             cmdNullOn.ExecuteNonQuery()
@@ -263,7 +263,7 @@ Partial Public Class ImportJRS
                                     WHERE km.meskum = {2} AND km.rokkum={3} AND (km.dtodch >= DATE({3},1,1) OR EMPTY(km.dtodch)) AND rks.meszaz={2} AND rks.rokzaz={3}", Lokality, subor, obdobie, rok)
 
             Dim mesacKumulativneObdobie As New Date(AplikaciaData.ROT.AppRok.Rok, AplikaciaData.ROT.Obdobie, 1)
-            adapter = New System.Data.OleDb.OleDbDataAdapter(sql, oleDbConnection)
+            adapter = New VfpOleDb.OleDbDataAdapter(sql, oleDbConnection)
             JRSKmen = New DataSet()
             adapter.Fill(JRSKmen, subor)
             Dim dtKmen As DataTable = JRSKmen.Tables(subor)

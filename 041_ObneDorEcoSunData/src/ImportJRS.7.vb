@@ -1,6 +1,6 @@
 Imports DevExpress.Xpo
 Imports System.Xml.XPath
-Imports System.Data.OleDb
+Imports VfpOleDb
 Imports ObneDor.Fw.Base.Retazce
 Imports System.Globalization
 Imports LinqToDB

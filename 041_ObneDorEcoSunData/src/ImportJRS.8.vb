@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports VfpOleDb
 Imports DevExpress.Data.Filtering
 Imports ObneDor.Fw.Base
 Imports ObneDor.Fw.Base.Retazce

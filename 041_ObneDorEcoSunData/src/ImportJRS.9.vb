@@ -26,17 +26,17 @@ Partial Public Class ImportJRS
         Dim vDotaz As String = String.Empty
 
 
-        Using ExternalConnection As New System.Data.OleDb.OleDbConnection(vCreateSql)
+        Using ExternalConnection As New VfpOleDb.OleDbConnection(vCreateSql)
 
             ExternalConnection.Open()
 
             ' With deleted records visible, deleted() marks them in del_zaznam so each import can
             ' decide whether to skip them.
-            Dim pCommand As New System.Data.OleDb.OleDbCommand("Set Deleted Off", ExternalConnection)
+            Dim pCommand As New VfpOleDb.OleDbCommand("Set Deleted Off", ExternalConnection)
             pCommand.ExecuteNonQuery()
 
             vDotaz = String.Format("SELECT deleted() as del_zaznam,osc as osc, rcisrp as rrodcis, menorp as rmeno, priezrp as rpriez, titulrp as rtitul, datnarrp as rdatnar,rodpom as rpomer, danbon as rnadan FROM {0}{1}", lAdresaMzdy, JRSRodina)
-            adapter = New System.Data.OleDb.OleDbDataAdapter(vDotaz, ExternalConnection)
+            adapter = New VfpOleDb.OleDbDataAdapter(vDotaz, ExternalConnection)
 
             JRSKmen = New DataSet
             adapter.Fill(JRSKmen, JRSRodina)
@@ -201,14 +201,14 @@ Partial Public Class ImportJRS
 
         Dim vCreateSql As String = "Provider=VFPOLEDB.1;Data Source=" & lAdresaUCT
         Dim vDotaz As String = String.Empty
-        Using ExternalConnection As New System.Data.OleDb.OleDbConnection(vCreateSql)
+        Using ExternalConnection As New VfpOleDb.OleDbConnection(vCreateSql)
             ExternalConnection.Open()
 
-            Dim pCommand As New System.Data.OleDb.OleDbCommand("Set Deleted Off", ExternalConnection)
+            Dim pCommand As New VfpOleDb.OleDbCommand("Set Deleted Off", ExternalConnection)
             pCommand.ExecuteNonQuery()
             vDotaz = String.Format("SELECT deleted() as del_zaznam, str as hs, nazstr as nazov FROM {0}{1}", lAdresaUCT, pTabStr)
 
-            adapter = New System.Data.OleDb.OleDbDataAdapter(vDotaz, ExternalConnection)
+            adapter = New VfpOleDb.OleDbDataAdapter(vDotaz, ExternalConnection)
 
             JRSCiselnik = New DataSet
             adapter.Fill(JRSCiselnik, pTabStr)
@@ -269,19 +269,19 @@ Partial Public Class ImportJRS
 
         Dim vCreateSql As String = "Provider=VFPOLEDB.1;Data Source=" & lAdresaMzdy
         Dim vDotaz As String = String.Empty
-        Using ExternalConnection As New System.Data.OleDb.OleDbConnection(vCreateSql)
+        Using ExternalConnection As New VfpOleDb.OleDbConnection(vCreateSql)
 
             ExternalConnection.Open()
 
-            Dim pCommand As New System.Data.OleDb.OleDbCommand("Set Deleted Off", ExternalConnection)
+            Dim pCommand As New VfpOleDb.OleDbCommand("Set Deleted Off", ExternalConnection)
             pCommand.ExecuteNonQuery()
-            pCommand = New System.Data.OleDb.OleDbCommand("Set Null On", ExternalConnection)
+            pCommand = New VfpOleDb.OleDbCommand("Set Null On", ExternalConnection)
             pCommand.ExecuteNonQuery()
 
             vDotaz = String.Format("SELECT deleted() as del_zaznam, osc as osc, rodcislo FROM {0}{1}", lAdresaMzdy, pTabStr)
 
             Dim vJRSDatum As New Date(CInt(AplikaciaData.ROT.AppRok.Rok), AplikaciaData.ROT.Obdobie, 1)
-            adapter = New System.Data.OleDb.OleDbDataAdapter(vDotaz, ExternalConnection)
+            adapter = New VfpOleDb.OleDbDataAdapter(vDotaz, ExternalConnection)
 
             JRSKmen = New DataSet
             adapter.Fill(JRSKmen, pTabStr)

@@ -1,5 +1,5 @@
 Imports System.Data
-Imports System.Data.OleDb
+Imports VfpOleDb
 Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
 Imports ObneDor.Fw.Base

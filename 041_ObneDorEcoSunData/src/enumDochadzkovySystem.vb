@@ -43,7 +43,7 @@ Public Enum enumDochadzkovySystem
     <System.ComponentModel.Browsable(False)> MSAccess = 102
     <System.ComponentModel.Browsable(False)> AbacusTime = 103
     <System.ComponentModel.Browsable(False)> AktivST = 104
-    <System.ComponentModel.Browsable(False)> ProMoDB = 105
+    <System.ComponentModel.Browsable(False)> ProMoDB = Zenrilio ' the FoxPro table ImportDochadzky reads (NacitajDochadzkuZenrilio)
     <System.ComponentModel.Browsable(False)> Elcomp = 106
     <System.ComponentModel.Browsable(False)> Cortex = 107
 End Enum

@@ -148,7 +148,7 @@ Public Class PamImportVfpTesty
     ''' Writes a dBase III table: the columns as "name type length[.decimals]" (C text, N number, D date yyyyMMdd), each
     ''' row its deletion mark (" " or "*") and its values; text in code page 1250, as WinPAM keeps it.
     ''' </summary>
-    Private Shared Sub ZapisDbf(cesta As String, stlpce As String(), ParamArray riadky As String()())
+    Friend Shared Sub ZapisDbf(cesta As String, stlpce As String(), ParamArray riadky As String()())
         Dim enc = Encoding.GetEncoding(1250)
         Dim polia = stlpce.Select(Function(c) c.Split(" "c, "."c)).Select(Function(p) New With {.Meno = p(0), .Typ = p(1)(0), .Dlzka = CInt(p(1).Substring(1)), .Des = If(p.Length > 2, CInt(p(2)), 0)}).ToList()
         Dim dlzkaVety = 1 + polia.Sum(Function(p) p.Dlzka)

@@ -7,7 +7,7 @@ Public Class ImportDochadzky
 
 #Region "Deklaracie a vlastnosti"
     Private fi As System.IO.FileInfo = Nothing
-    Private adapter As System.Data.OleDb.OleDbDataAdapter
+    Private adapter As VfpOleDb.OleDbDataAdapter
     Private ZenriLio As DataSet
     Private DefaultAdresar As String = String.Empty
     Public ImpUow As EcoSun.Data.UnitOfWorkEcoSun = Nothing
@@ -181,16 +181,16 @@ Public Class ImportDochadzky
         ' The provider takes the folder as its data source. The table itself is named by its full
         ' path in the FROM clause.
         Dim lZdrojFoxPro As String = "Provider=VFPOLEDB.1;Data Source=" & fi.DirectoryName
-        Dim pripojenie As System.Data.OleDb.OleDbConnection = New System.Data.OleDb.OleDbConnection(lZdrojFoxPro)
+        Dim pripojenie As VfpOleDb.OleDbConnection = New VfpOleDb.OleDbConnection(lZdrojFoxPro)
         Using pripojenie
             pripojenie.Open()
             ' With Deleted Off the table also returns rows marked as deleted. deleted() reports
             ' that mark in del_zaznam.
-            Dim velk2 As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand("Set Deleted Off", pripojenie)
+            Dim velk2 As VfpOleDb.OleDbCommand = New VfpOleDb.OleDbCommand("Set Deleted Off", pripojenie)
             velk2.ExecuteNonQuery()
             Dim lPoznamky As String = String.Empty
             Dim lSQL As String = String.Format("Select deleted() As del_zaznam, osc as osc, druh as druh, datum as datum, hodiny as hodiny FROM {0}", lImportovanySubor)
-            adapter = New System.Data.OleDb.OleDbDataAdapter(lSQL, pripojenie)
+            adapter = New VfpOleDb.OleDbDataAdapter(lSQL, pripojenie)
             ZenriLio = New DataSet
             adapter.Fill(ZenriLio, "zenrilio")
 
