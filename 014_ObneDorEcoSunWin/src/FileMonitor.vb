@@ -2,7 +2,8 @@ Imports System.IO
 
 ''' <summary>
 ''' Watches a folder for new files with one extension and reports each one (SuborVznikol) on the
-''' thread of the given window, so handlers may touch the program's windows and data.
+''' thread of the given window, so handlers may touch the program's windows and data. A folder that is not
+''' there yet is made (its owners leave the subfolders to be made on demand: TerminalEanAndroidDorraTix.Inicializacia).
 ''' </summary>
 Public Class FileMonitor
     Implements IDisposable
@@ -12,6 +13,7 @@ Public Class FileMonitor
     Private ReadOnly Watcher As FileSystemWatcher
 
     Public Sub New(ByVal pOkno As ComponentModel.ISynchronizeInvoke, ByVal pAdresar As String, ByVal pPripona As String)
+        Directory.CreateDirectory(pAdresar)
         Watcher = New FileSystemWatcher(pAdresar, "*." & pPripona.TrimStart("."c)) With {
             .SynchronizingObject = pOkno,
             .NotifyFilter = NotifyFilters.FileName Or NotifyFilters.LastWrite

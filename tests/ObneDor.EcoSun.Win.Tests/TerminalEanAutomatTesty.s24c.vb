@@ -9,7 +9,7 @@ Public Class TerminalEanAutomatTesty
 
     ''' <summary>
     ''' The computer's settings (parPeriferiaDorraTix): the terminal on, its folder, automatic mode, the receipt's document
-    ''' type, lines merged. The terminal leaves a receipt (movement 1) from a supplier: one card 12 pieces, another 2 and 3.
+    ''' type, lines merged; the folder holds no "doklady" yet. The terminal leaves a receipt (movement 1) from a supplier: one card 12 pieces, another 2 and 3.
     ''' The program makes a receipt (PE) of that type and supplier with two lines, 12 and 5 pieces, and moves the file to
     ''' doklady/spracovany.
     ''' </summary>
@@ -21,7 +21,7 @@ Public Class TerminalEanAutomatTesty
         Using s As New EcoSunStart()
             Dim sync = Path.Combine(s.Adresar, "dorratix")
             Dim doklady = Path.Combine(sync, "doklady")
-            Directory.CreateDirectory(doklady)
+            Directory.CreateDirectory(sync)
             Using zaciatok = KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick()), sledovac = ZachytPravidla(pravidla)
                 s.Spusti(
                     Sub(okno)
