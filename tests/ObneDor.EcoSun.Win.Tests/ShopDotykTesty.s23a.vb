@@ -67,6 +67,13 @@ Public Class ShopDotykTesty
                         Using KedSaOtvori(Of ShopPredajKVydaniu)(
                             Sub(f)
                                 uhradene = True
+                                Dim dotyk = Application.OpenForms.OfType(Of EditShopPredajTouch)().FirstOrDefault()
+                                Dim par = If(dotyk Is Nothing, Nothing, GetType(EditShopPredaj).GetField("Paragon", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dotyk))
+                                If par IsNot Nothing Then
+                                    For Each p As tParagonPol In par.Polozky
+                                        Console.WriteLine("Položka pri úhrade: " & If(p.SkladKarta Is Nothing, "(bez karty)", p.SkladKarta.Cislo) & " " & p.Vydaj & " zmazaná=" & p.IsDeleted)
+                                    Next
+                                End If
                                 Prvok(Of DevExpress.XtraEditors.SimpleButton)(f, "cmdEuro20").PerformClick()
                                 Application.DoEvents()
                                 Prvok(Of DevExpress.XtraEditors.SimpleButton)(f, "bSimpleButtonUhradit").PerformClick()
@@ -105,7 +112,16 @@ Public Class ShopDotykTesty
                                         If Not f.IsDisposed Then f.Close()
                                     End Try
                                 End Sub)
-                                Using ZachytPravidla(pravidla)
+                                ' A plain MessageBox (the emulator's refusals) is read into pravidla and closed, so the run never hangs.
+                                Dim okienka As New Timer With {.Interval = 300}
+                                AddHandler okienka.Tick, Sub()
+                                                             For Each m In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm").ToList()
+                                                                 pravidla.Add("MessageBox: " & String.Join(" ", m.Controls.Cast(Of Control)().Select(Function(c) c.Text)) & " " & m.Text)
+                                                                 m.Close()
+                                                             Next
+                                                         End Sub
+                                okienka.Start()
+                                Using o = okienka, z = ZachytPravidla(pravidla)
                                     panel.BarButtonItemNovy.PerformClick()
                                     CrmOknaTesty.Cakaj(Function() If(otvorene AndAlso Not Application.OpenForms.OfType(Of EditShopPredajTouch)().Any(Function(x) x.Visible), "zatvorene", Nothing))
                                 End Using
