@@ -10,16 +10,16 @@ Public Class ShopDotykTesty
     ''' A touch profile "Bar" with the group "Nápoje" and a tile for the card "Minerálka 1,5 l" (6,17). This computer's
     ''' register is the emulator (040) and its screen the touch one with that profile; the program runs without 5-cent
     ''' rounding (no5c.dat beside it). SHOP -> "Predaj cez pokladňu", Nový opens EditShopPredajTouch: the numpad's +
-    ''' makes the entry 2 ks, the tile is tapped (the line is stored) and the receipt
-    ''' closed (Uzatvoriť, the numpad's + key). The old payment window (ShopPredajKVydaniu) opens: a 20 € note is tapped, Uhradiť.
-    ''' The receipt is stored closed with its line of 2 ks, 12,34 in cash with 7,66 change and no rounding line; the
-    ''' emulator's journal prints the item and 12,34.
+    ''' makes the entry 2 ks, the tile is tapped (the line is stored, the search field moves on to the next, empty line) and
+    ''' the receipt closed (Uzatvoriť, the numpad's + key). The old payment window (ShopPredajKVydaniu) opens: a 20 € note is
+    ''' tapped, Uhradiť; the change 7,66 is shown until Koniec. The receipt is stored closed with its line
+    ''' MIN-15 of 2 ks, 12,34 in cash and no rounding line; the emulator's journal prints the item and 12,34.
     ''' </summary>
     <Fact>
     Public Sub DotykovyPredaj_DlazdicaANumpad_HotovostBezZaokruhlenia()
         Dim emulator = Path.Combine(Path.GetTempPath(), "emulator-" & Guid.NewGuid().ToString("N"))
         Dim kartaOid, profilOid As Guid
-        Dim otvorene As Boolean = False, uhradene As Boolean = False
+        Dim otvorene As Boolean = False, uhradene As Boolean = False, vydat As String = Nothing
         Dim chyba As Exception = Nothing
         Dim pravidla As New List(Of String)
         ' The program reads no5c.dat beside it once per process; the file is not written into the shared bin folder
@@ -67,13 +67,6 @@ Public Class ShopDotykTesty
                         Using KedSaOtvori(Of ShopPredajKVydaniu)(
                             Sub(f)
                                 uhradene = True
-                                Dim dotyk = Application.OpenForms.OfType(Of EditShopPredajTouch)().FirstOrDefault()
-                                Dim par = If(dotyk Is Nothing, Nothing, GetType(EditShopPredaj).GetField("Paragon", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dotyk))
-                                If par IsNot Nothing Then
-                                    For Each p As tParagonPol In par.Polozky
-                                        Console.WriteLine("Položka pri úhrade: " & If(p.SkladKarta Is Nothing, "(bez karty)", p.SkladKarta.Cislo) & " " & p.Vydaj & " zmazaná=" & p.IsDeleted)
-                                    Next
-                                End If
                                 Prvok(Of DevExpress.XtraEditors.SimpleButton)(f, "cmdEuro20").PerformClick()
                                 Application.DoEvents()
                                 Prvok(Of DevExpress.XtraEditors.SimpleButton)(f, "bSimpleButtonUhradit").PerformClick()
@@ -96,11 +89,7 @@ Public Class ShopDotykTesty
                                         Application.DoEvents()
                                         ' "Uzatvoriť" of the touch layout sends the numpad's + key to the search field (SendKeys, which
                                         ' does not reach the form under Xvfb: the key is then given as the form's key handling gets it).
-                                        Dim vyhladat = Prvok(Of Control)(f, "bButtonEditVyhladat")
-                                        vyhladat.Focus()
-                                        Application.DoEvents()
-                                        ' The search field keeps the tapped card's number: the numpad's C clears it.
-                                        Prvok(Of DevExpress.XtraEditors.SimpleButton)(f, "cmdNumClear").PerformClick()
+                                        Prvok(Of Control)(f, "bButtonEditVyhladat").Focus()
                                         Application.DoEvents()
                                         Prvok(Of DevExpress.XtraEditors.SimpleButton)(f, "BSimpleButtonNotSelectableUzatvorit").PerformClick()
                                         Application.DoEvents()
@@ -119,6 +108,11 @@ Public Class ShopDotykTesty
                                                                  pravidla.Add("MessageBox: " & String.Join(" ", m.Controls.Cast(Of Control)().Select(Function(c) c.Text)) & " " & m.Text)
                                                                  m.Close()
                                                              Next
+                                                             ' The change to give back is shown from the print on until Koniec is pressed.
+                                                             For Each i In Application.OpenForms.OfType(Of ShopPredajKVydaniuInfo)().Where(Function(x) x.Visible).ToList()
+                                                                 vydat = Prvok(Of Control)(i, "BLabelControlVydat").Text
+                                                                 Prvok(Of DevExpress.XtraEditors.SimpleButton)(i, "BSimpleButtonKoniec").PerformClick()
+                                                             Next
                                                          End Sub
                                 okienka.Start()
                                 Using o = okienka, z = ZachytPravidla(pravidla)
@@ -134,12 +128,14 @@ Public Class ShopDotykTesty
             Assert.True(otvorene, "the touch sale window did not open; messages: " & String.Join(" | ", s.Hlasky))
             Assert.True(uhradene, "the payment window did not open; messages: " & String.Join(" | ", s.Hlasky))
             Assert.Empty(pravidla)
+            Assert.Contains("7,66", vydat)
             Using uow As New UnitOfWorkEcoSun(s.AppData)
                 Dim paragon = New XPQuery(Of tParagon)(uow).SingleOrDefault()
                 Assert.NotNull(paragon)
                 Assert.Equal("U"c, paragon.Stav)
                 Dim polozka = paragon.Polozky.Cast(Of tParagonPol)().Single()
                 Assert.Equal(kartaOid, polozka.SkladKarta.Oid)
+                Assert.Equal("MIN-15", polozka.CisloPolozky)
                 Assert.Equal(2D, polozka.Vydaj)
                 Assert.Equal(12.34D, paragon.Celkom)
                 Dim platby = paragon.Platby.Cast(Of tPlatba)().ToList()
