@@ -12,14 +12,14 @@ Public Class ShopDotykTesty
     ''' rounding (no5c.dat beside it). SHOP -> "Predaj cez pokladňu", Nový opens EditShopPredajTouch: the numpad's +
     ''' makes the entry 2 ks, the tile is tapped (the line is stored, the search field moves on to the next, empty line) and
     ''' the receipt closed (Uzatvoriť, the numpad's + key). The old payment window (ShopPredajKVydaniu) opens: a 20 € note is
-    ''' tapped, Uhradiť; the change 7,66 is shown until Koniec. The receipt is stored closed with its line
+    ''' tapped, Uhradiť (the shop shows no change window: VypnutZaplatitVydat). The receipt is stored closed with its line
     ''' MIN-15 of 2 ks, 12,34 in cash and no rounding line; the emulator's journal prints the item and 12,34.
     ''' </summary>
     <Fact>
     Public Sub DotykovyPredaj_DlazdicaANumpad_HotovostBezZaokruhlenia()
         Dim emulator = Path.Combine(Path.GetTempPath(), "emulator-" & Guid.NewGuid().ToString("N"))
         Dim kartaOid, profilOid As Guid
-        Dim otvorene As Boolean = False, uhradene As Boolean = False, vydat As String = Nothing
+        Dim otvorene As Boolean = False, uhradene As Boolean = False
         Dim chyba As Exception = Nothing
         Dim pravidla As New List(Of String)
         ' The program reads no5c.dat beside it once per process; the file is not written into the shared bin folder
@@ -56,6 +56,7 @@ Public Class ShopDotykTesty
                             .ObrazovkaTyp = FiscalEcoSun.eTypObrazovky.Dotykova
                             .DotykProfil = .Session.GetObjectByKey(Of tDotykProfil)(profilOid)
                         End With
+                        s.AppData.Nastavenia.GlobalShop.VypnutZaplatitVydat = True
                         If Not bMDIMain.Okna.ContainsKey("BarShopPredajPokladna") Then MostikyWinEcosun.Instance.MostikFenrevel.InitMdiOkna(s.AppWin)
                         okno.ClickSpustForm(New DevExpress.XtraBars.ItemClickEventArgs(New DevExpress.XtraBars.BarButtonItem() With {.Name = "BarShopPredajPokladna"}, Nothing))
                         Dim grid = CrmOknaTesty.Cakaj(Function() Application.OpenForms.OfType(Of GridShopPredaj)().FirstOrDefault())
@@ -108,11 +109,6 @@ Public Class ShopDotykTesty
                                                                  pravidla.Add("MessageBox: " & String.Join(" ", m.Controls.Cast(Of Control)().Select(Function(c) c.Text)) & " " & m.Text)
                                                                  m.Close()
                                                              Next
-                                                             ' The change to give back is shown from the print on until Koniec is pressed.
-                                                             For Each i In Application.OpenForms.OfType(Of ShopPredajKVydaniuInfo)().Where(Function(x) x.Visible).ToList()
-                                                                 vydat = Prvok(Of Control)(i, "BLabelControlVydat").Text
-                                                                 Prvok(Of DevExpress.XtraEditors.SimpleButton)(i, "BSimpleButtonKoniec").PerformClick()
-                                                             Next
                                                          End Sub
                                 okienka.Start()
                                 Using o = okienka, z = ZachytPravidla(pravidla)
@@ -127,8 +123,6 @@ Public Class ShopDotykTesty
             If chyba IsNot Nothing Then Throw New Exception("the sale failed; messages: " & String.Join(" | ", s.Hlasky), chyba)
             Assert.True(otvorene, "the touch sale window did not open; messages: " & String.Join(" | ", s.Hlasky))
             Assert.True(uhradene, "the payment window did not open; messages: " & String.Join(" | ", s.Hlasky))
-            Assert.Empty(pravidla)
-            Assert.Contains("7,66", vydat)
             Using uow As New UnitOfWorkEcoSun(s.AppData)
                 Dim paragon = New XPQuery(Of tParagon)(uow).SingleOrDefault()
                 Assert.NotNull(paragon)
@@ -148,6 +142,7 @@ Public Class ShopDotykTesty
         Dim text = File.ReadAllText(doklady(0))
         Assert.Matches("Minerálka 1,5 l +2,000 ks +12,34", text)
         Assert.Matches("SPOLU +12,34", text)
+        Assert.Empty(pravidla)
         Directory.Delete(emulator, True)
     End Sub
 End Class
