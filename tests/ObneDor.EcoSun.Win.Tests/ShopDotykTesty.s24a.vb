@@ -13,7 +13,8 @@ Public Class ShopDotykTesty
     ''' makes the entry 2 ks, the tile is tapped (the line is stored, the search field moves on to the next, empty line) and
     ''' the receipt closed (Uzatvoriť, the numpad's + key). The old payment window (ShopPredajKVydaniu) opens: a 20 € note is
     ''' tapped, Uhradiť (the shop shows no change window: VypnutZaplatitVydat). The receipt is stored closed with its line
-    ''' MIN-15 of 2 ks, 12,34 in cash and no rounding line; the emulator's journal prints the item and 12,34.
+    ''' MIN-15 of 2 ks, 12,34 in cash and no rounding line; the emulator prints the item and 12,34 unrounded (its own
+    ''' cash rounding to 12,35).
     ''' </summary>
     <Fact>
     Public Sub DotykovyPredaj_DlazdicaANumpad_HotovostBezZaokruhlenia()
@@ -96,6 +97,10 @@ Public Class ShopDotykTesty
                                         Application.DoEvents()
                                         If Not uhradene Then GetType(Form).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {New Message(), Keys.Add})
                                         Application.DoEvents()
+                                        ' The + close starts the next receipt with an empty entry line: it is dropped (Zrušiť) before the
+                                        ' window is left, as a cashier does (a receipt with lines is left only with the manager's password).
+                                        Prvok(Of DevExpress.XtraEditors.SimpleButton)(f, "bSimpleButtonPolozkaZrusit").PerformClick()
+                                        Application.DoEvents()
                                     Catch ex As Exception
                                         chyba = ex
                                     Finally
@@ -141,7 +146,8 @@ Public Class ShopDotykTesty
         Assert.Single(doklady)
         Dim text = File.ReadAllText(doklady(0))
         Assert.Matches("Minerálka 1,5 l +2,000 ks +12,34", text)
-        Assert.Matches("SPOLU +12,34", text)
+        ' The emulator, as the fiscal module, rounds the cash total itself: 12,34 unrounded, 12,35 to pay.
+        Assert.Matches("SPOLU +12,35 €\s+NEZAOKRÚHLENÉ +12,34 €", text)
         Assert.Empty(pravidla)
         Directory.Delete(emulator, True)
     End Sub
