@@ -17,11 +17,20 @@ Public Class PripomienkyNarPlatIK
     ''' z-order.
     ''' </summary>
     Private Sub MakeTopMost()
-        SetWindowPos(Me.Handle, HWND_TOPMOST, 0, 0, 0, 0, SWP_NOMOVE Or SWP_NOSIZE)
+        Try
+            SetWindowPos(Me.Handle, HWND_TOPMOST, 0, 0, 0, 0, SWP_NOMOVE Or SWP_NOSIZE)
+        Catch ex As Exception When TypeOf ex Is EntryPointNotFoundException OrElse TypeOf ex Is DllNotFoundException
+            ' No user32 (Mono on Linux): the form's own TopMost does the same.
+            Me.TopMost = True
+        End Try
     End Sub
 
     Private Sub MakeNormal()
-        SetWindowPos(Me.Handle, HWND_NOTOPMOST, 0, 0, 0, 0, SWP_NOMOVE Or SWP_NOSIZE)
+        Try
+            SetWindowPos(Me.Handle, HWND_NOTOPMOST, 0, 0, 0, 0, SWP_NOMOVE Or SWP_NOSIZE)
+        Catch ex As Exception When TypeOf ex Is EntryPointNotFoundException OrElse TypeOf ex Is DllNotFoundException
+            Me.TopMost = False
+        End Try
     End Sub
 
     Private Zoznam As Fw.Data.XPCollectionSun(Of Data.tVystupNarodeniny)

@@ -135,7 +135,7 @@ Public Class TBGScanWatcher
                 Exit Sub
             End If
         End If
-        Dim scanDirParts = scan.Split("\")
+        Dim scanDirParts = scan.Split("\"c, IO.Path.DirectorySeparatorChar)
         ' The parent folder name selects the type or template. For Scan\Faktury\a.pdf it is
         ' "Faktury". A file in the root gets the root folder's own name.
         Dim lpredpis = scanDirParts(scanDirParts.Length - 2)
@@ -170,7 +170,7 @@ Public Class TBGScanWatcher
 
         Dim fscan = New IO.FileInfo(scan)
 
-        Dim scanDirParts = scan.Split("\")
+        Dim scanDirParts = scan.Split("\"c, IO.Path.DirectorySeparatorChar)
         Dim lpredpis = scanDirParts(scanDirParts.Length - 2)
 
         Dim uow As UnitOfWorkEcoSun = New UnitOfWorkEcoSun(AplData)
@@ -267,7 +267,7 @@ Public Class TBGScanWatcher
         Dim lsuma As Decimal = 0
         Dim lvlastnaRecord = "cislo"
         xml.Load(fscan.FullName)
-        Dim scanDirParts = xmlscan.Split("\")
+        Dim scanDirParts = xmlscan.Split("\"c, IO.Path.DirectorySeparatorChar)
         Dim lpredpis = scanDirParts(scanDirParts.Length - 2)
         ' The parent folder chooses the element holding the document number, with "cislo" by
         ' default. Option Compare Text makes these matches case-insensitive.
@@ -336,7 +336,7 @@ Public Class TBGScanWatcher
         Dim lvlastnaRecord = "cislo"
 
         xml.Load(fscan.FullName)
-        Dim scanDirParts = scan.Split("\")
+        Dim scanDirParts = scan.Split("\"c, IO.Path.DirectorySeparatorChar)
         Dim lpredpis = scanDirParts(scanDirParts.Length - 2)
         Dim ziadaneIco As String = "ico"
         If lpredpis = "Dodacie listy" Then

@@ -590,6 +590,7 @@ namespace DevExpress.Xpo.DB
                 case FunctionOperatorType.GetDay: return "cast(strftime('%d'," + A(0) + ") as integer)";
                 case FunctionOperatorType.GetHour: return "cast(strftime('%H'," + A(0) + ") as integer)";
                 case FunctionOperatorType.GetMinute: return "cast(strftime('%M'," + A(0) + ") as integer)";
+                case FunctionOperatorType.GetDayOfYear: return "cast(strftime('%j'," + A(0) + ") as integer)";
                 case FunctionOperatorType.AddDays: return "datetime(" + A(0) + ", (" + A(1) + ") || ' days')";
                 case FunctionOperatorType.AddMonths: return "datetime(" + A(0) + ", (" + A(1) + ") || ' months')";
                 case FunctionOperatorType.AddYears: return "datetime(" + A(0) + ", (" + A(1) + ") || ' years')";
