@@ -17,20 +17,11 @@ Public Class PripomienkyNarPlatIK
     ''' z-order.
     ''' </summary>
     Private Sub MakeTopMost()
-        Try
-            SetWindowPos(Me.Handle, HWND_TOPMOST, 0, 0, 0, 0, SWP_NOMOVE Or SWP_NOSIZE)
-        Catch ex As Exception When TypeOf ex Is EntryPointNotFoundException OrElse TypeOf ex Is DllNotFoundException
-            ' No user32 (Mono on Linux): the form's own TopMost does the same.
-            Me.TopMost = True
-        End Try
+        SetWindowPos(Me.Handle, HWND_TOPMOST, 0, 0, 0, 0, SWP_NOMOVE Or SWP_NOSIZE)
     End Sub
 
     Private Sub MakeNormal()
-        Try
-            SetWindowPos(Me.Handle, HWND_NOTOPMOST, 0, 0, 0, 0, SWP_NOMOVE Or SWP_NOSIZE)
-        Catch ex As Exception When TypeOf ex Is EntryPointNotFoundException OrElse TypeOf ex Is DllNotFoundException
-            Me.TopMost = False
-        End Try
+        SetWindowPos(Me.Handle, HWND_NOTOPMOST, 0, 0, 0, 0, SWP_NOMOVE Or SWP_NOSIZE)
     End Sub
 
     Private Zoznam As Fw.Data.XPCollectionSun(Of Data.tVystupNarodeniny)

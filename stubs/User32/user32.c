@@ -24,3 +24,12 @@ int ShowWindow(int hWnd, int nCmdShow)
     (void)hWnd; (void)nCmdShow;
     return 0;
 }
+
+/* SetWindowPos: 014 PripomienkyNarPlatIK keeps its reminders window above the others (HWND_TOPMOST, without moving or
+ * sizing it) and lets it go back (HWND_NOTOPMOST). As with ShowWindow, no native entry here reaches Mono's X11 windows:
+ * the call is accepted and answered non-zero (done), and the window stays where Windows Forms keeps it. */
+int SetWindowPos(void *hWnd, void *hWndInsertAfter, int x, int y, int cx, int cy, unsigned int uFlags)
+{
+    (void)hWnd; (void)hWndInsertAfter; (void)x; (void)y; (void)cx; (void)cy; (void)uFlags;
+    return 1;
+}
