@@ -25,6 +25,8 @@ Partial Public Class uPanelGrid
             CType(zdroj, XPView).Reload()
         End If
         GridControl.RefreshDataSource()
+        ' A child panel's collection (e.g. a statement's rows) is read again too.
+        For Each c In ChildPanels.OfType(Of uPanelGrid)().Select(Function(x) TryCast(x.DataSource, XPBaseCollection)).Where(Function(x) x IsNot Nothing) : c.Reload() : Next
         If kluc IsNot Nothing AndAlso GridView IsNot Nothing Then
             For i = 0 To GridView.DataRowCount - 1
                 Dim o = TryCast(GridView.GetRow(i), PersistentBase)
