@@ -112,6 +112,8 @@ Public Class PuDphTesty
                                 PuDennikTesty.Zadaj(f, "BLookUpEditXpcKontrolnyVykaz", f.EditUnitOfWork.FindObject(Of tKontrolnyDefiniciaVykaz)(CriteriaOperator.Parse("Kod = '2023/07v3'")).Oid)
                                 PuDennikTesty.Zadaj(f, "BCalcEditRok", datum.Year)
                                 PuDennikTesty.Zadaj(f, "BCalcEditMesKvart", datum.Month)
+                                Console.WriteLine($"V {f.EditObjectVykaz.Rok} {f.EditObjectVykaz.Mesiac} {f.EditObjectVykaz.DatumOd:o} {f.EditObjectVykaz.DatumDo:o} {f.EditObjectVykaz.Definicia?.Kod} {f.EditObjectVykaz.DefiniciaKV?.Popis}")
+                                For Each d In New XPCollection(Of tDphDefiniciaVykaz)(f.EditUnitOfWork) : Console.WriteLine($"D {d.Kod} {d.PlatnostOd:o} {d.PlatnostDo:o}") : Next
                                 Using ZachytPravidla(pravidla)
                                     f.BarButtonItemUlozZavri.PerformClick()
                                     PuDennikTesty.Cakaj(Function() If(pravidla.Count > 0 OrElse Not f.Visible, "x", Nothing))
