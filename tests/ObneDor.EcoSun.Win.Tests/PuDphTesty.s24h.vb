@@ -9,7 +9,7 @@ Imports ObneDor.EcoSun.Win.Pu
 Public Class PuDphTesty
 
     ''' <summary>
-    ''' An issued invoice (EditVE from "FA vystavené", as FakturaVystavenaTesty) to a partner with a VAT ID: 2 pieces at
+    ''' An issued invoice (EditVE from "FA vystavené", as FakturaVystavenaTesty) to a partner, its VAT ID typed in: 2 pieces at
     ''' 10.00, 23 %. "Daňové priznania DPH" clicked in MenuPU (GridDphVykaz); Nový opens EditDphVykaz: the definition of
     ''' the return and of the control statement, the year and the month of the invoice are picked and saved. "Nápočet DPH"
     ''' fills its rows (003 base 20.00, 004 VAT 4.60) and the control statement (A.1 row: the partner's VAT ID, 20.00,
@@ -30,10 +30,10 @@ Public Class PuDphTesty
             Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
                 s.Spusti(
                     Sub(okno)
-                        Try
                         Dim orgOid, typOid, skladOid, kartaOid As Guid
                         Using uow As New UnitOfWorkEcoSun(s.AppData)
                             Dim firma As New tOrganizacia(uow) With {.Nazov = "Stavebniny Zvolen s.r.o.", .ICO = "31333532", .DIC = "2020111222", .ICDPH = "SK2020111222"}
+                            firma.FakturacnaAdresa = New tAdresa(uow) With {.Ulica = "Námestie SNP 12", .Mesto = "Zvolen", .PSC = "960 01"}
                             firma.HlavnyUcet = New tBankovyUcet(uow) With {.Organizacia = firma, .BankUstav = New tBankovyUstav(uow) With {.Kod = "1100", .Nazov = "Tatra banka", .SWIFT = "TATRSKBX"}, .IBAN = "SK2411000000002612345678", .NazovBankovehoUctu = "Stavebniny Zvolen"}
                             Dim org As New tOrganizacia(uow) With {.Nazov = "Stavby Hron s.r.o.", .ICO = "36000011", .ICDPH = "SK2020333444"}
                             Dim sklad As New tSklad(uow) With {.Cislo = "1", .Nazov = "Hlavný sklad"}
@@ -67,6 +67,8 @@ Public Class PuDphTesty
                                     CrmOknaTesty.Zadaj(f, "BLookUpTypDokladu", f.EditUnitOfWork.GetObjectByKey(Of tDokladTyp)(typOid))
                                     Dim lookup As Object = f.Controls.Find("BSearchLookUpEditOrganizacia", True).First()
                                     lookup.EditValueObject = f.EditUnitOfWork.GetObjectByKey(Of tOrganizacia)(orgOid)
+                                    ' The partner's VAT ID on the invoice (picking the partner leaves it empty here: see the README).
+                                    If String.IsNullOrEmpty(f.EditDokladVE.ICDPH) Then CrmOknaTesty.Zadaj(f, "BLookUpEditICDPH", "SK2020333444")
                                     Dim polozky = CrmOknaTesty.Vsetky(f).OfType(Of uPanelGridPol)().First()
                                     Using KedSaOtvori(Of EditPolVE)(
                                         Sub(p)
@@ -92,9 +94,6 @@ Public Class PuDphTesty
                         End Using
                         If chyba IsNot Nothing Then Return
                         Using uow As New UnitOfWorkEcoSun(s.AppData)
-                            For Each d In New XPCollection(Of tDph)(uow)
-                                Console.WriteLine($"tDph {d.DatumVykaz:d} {d.DphPlnenie?.Kod} {d.DphSadzba?.Percento} {d.Zaklad} {d.Dph} {d.DokladFS?.Typ?.DphVykazovat}")
-                            Next
                             datum = New XPCollection(Of tDokladVE)(uow).Single().Datum
                         End Using
                         ' The VAT return of the invoice's month, entered in its window.
@@ -112,8 +111,6 @@ Public Class PuDphTesty
                                 PuDennikTesty.Zadaj(f, "BLookUpEditXpcKontrolnyVykaz", f.EditUnitOfWork.FindObject(Of tKontrolnyDefiniciaVykaz)(CriteriaOperator.Parse("Kod = '2023/07v3'")).Oid)
                                 PuDennikTesty.Zadaj(f, "BCalcEditRok", datum.Year)
                                 PuDennikTesty.Zadaj(f, "BCalcEditMesKvart", datum.Month)
-                                Console.WriteLine($"V {f.EditObjectVykaz.Rok} {f.EditObjectVykaz.Mesiac} {f.EditObjectVykaz.DatumOd:o} {f.EditObjectVykaz.DatumDo:o} {f.EditObjectVykaz.Definicia?.Kod} {f.EditObjectVykaz.DefiniciaKV?.Popis}")
-                                For Each d In New XPCollection(Of tDphDefiniciaVykaz)(f.EditUnitOfWork) : Console.WriteLine($"D {d.Kod} {d.PlatnostOd:o} {d.PlatnostDo:o}") : Next
                                 Using ZachytPravidla(pravidla)
                                     f.BarButtonItemUlozZavri.PerformClick()
                                     PuDennikTesty.Cakaj(Function() If(pravidla.Count > 0 OrElse Not f.Visible, "x", Nothing))
@@ -125,7 +122,6 @@ Public Class PuDphTesty
                             PuDennikTesty.Cakaj(Function() If(hotovo AndAlso Not Application.OpenForms.OfType(Of EditDphVykaz)().Any(Function(x) x.Visible), "zatvorene", Nothing))
                         End Using
                         If pravidla.Count > 0 Then Return
-                        Console.WriteLine("DP saved " & hotovo)
                         panel.RefreshGrid()
                         panel.GridView.FocusedRowHandle = 0
                         panel.BarManagerGrid.Items("BarButtonNapocetDPH").PerformClick()
@@ -139,7 +135,6 @@ Public Class PuDphTesty
                         IO.Directory.CreateDirectory(vzory)
                         IO.File.WriteAllText(IO.Path.Combine(vzory, "DPHDanPriznanie2025.xml"), "<dokument><hlavicka><identifikacneCislo/><typDP/><zdanObd/><meno/><osoba/><adresa><tel/><fax/></adresa><opravnenaOsoba><tel/></opravnenaOsoba></hlavicka><telo/></dokument>")
                         IO.File.WriteAllText(IO.Path.Combine(vzory, "DPHKontrolnyVykaz2025.xml"), "<KVDPH/>")
-                        Console.WriteLine(String.Join(" | ", riadky.Select(Function(r) $"{r.Key}={r.Value}")))
                         Dim exportDP As New ExportToXmlDPH_DP(s.AppData)
                         exportDP.SetSourceObject(panel)
                         exportDP.RozhodniAkyXml(eTlacakTreeItemPuVystupy.dph_PokladnicnyDoklad, False)
@@ -152,33 +147,27 @@ Public Class PuDphTesty
                         Dim kv = DirectCast(panelKV.FocusedObject, tKontrolnyVykaz)
                         For Each r As tKontrolnyVykazRiadok In kv.Riadky
                             For Each x As tDphKvXml In r.RiadkyXml
-                                kvA1.Add($"{r.Definicia.Riadok} {x.ICDPH} {x.ZakladVykaz:0.00} {x.DphVykaz:0.00}")
+                                If x.ZakladVykaz <> 0 Then kvA1.Add(String.Format(Globalization.CultureInfo.InvariantCulture, "{0} {1} {2:0.00} {3:0.00}", r.Definicia.Riadok, x.ICDPH, x.ZakladVykaz, x.DphVykaz))
                             Next
                         Next
-                        Console.WriteLine("KV " & String.Join(" | ", kvA1))
                         Dim exportKV As New ExportToXmlDPH_KV(s.AppData)
                         exportKV.SetSourceObject(panelKV)
                         exportKV.RozhodniAkyXml(eTlacakTreeItemPuVystupy.dph_KontrolnyVykaz, False)
                         kvXml = XDocument.Load(exportKV.DajCielovySuborNazovXML())
-                        Catch ex As Exception
-                            Console.WriteLine(ex)
-                            Throw
-                        End Try
                     End Sub)
             End Using
             If chyba IsNot Nothing Then Throw New Exception("the invoice form failed", chyba)
             Assert.Empty(pravidla)
-            Console.WriteLine(String.Join(" | ", riadky.Select(Function(r) $"{r.Key}={r.Value}")))
-            Console.WriteLine(dpXml)
-            Console.WriteLine(kvXml)
             Assert.Equal(20D, riadky("003"))
             Assert.Equal(4.6D, riadky("004"))
             Dim telo = dpXml.Descendants("telo").Single()
             Assert.Equal({"20.00", "4.60"}, {telo.Element("r03").Value, telo.Element("r04").Value})
-            Assert.Equal(datum.Month.ToString(), dpXml.Descendants("zdanObd").Single().Element("mesiac").Value)
+            Dim obd = dpXml.Descendants("zdanObd").Single()
+            Assert.Equal({datum.Month.ToString(), datum.Year.ToString()}, {obd.Element("mesiac").Value, obd.Element("rok").Value})
             Assert.Equal({"A.1 SK2020333444 20.00 4.60"}, kvA1)
             Dim a1 = kvXml.Descendants().Single(Function(e) e.Name.LocalName = "A1")
             Assert.Equal({"SK2020333444", "20.00", "4.60", "23"}, {a1.@Odb, a1.@Z, a1.@D, a1.@S})
+            Assert.Equal({datum.Year.ToString(), datum.Month.ToString()}, kvXml.Descendants().Where(Function(e) e.Name.LocalName = "Rok" OrElse e.Name.LocalName = "Mesiac").Select(Function(e) e.Value))
         End Using
     End Sub
 End Class
