@@ -15,8 +15,7 @@ Public Class PuDphTesty
     ''' fills its rows (003 base 20.00, 004 VAT 4.60) and the control statement (A.1 row: the partner's VAT ID, 20.00,
     ''' 4.60); "Kontrolné výkazy DPH" lists it. Both are exported as the print tree's "Daňové priznanie XML" and
     ''' "Kontrolný výkaz XML" export them (ExportToXmlDPH_DP, ExportToXmlDPH_KV) and the files are read back. The empty
-    ''' forms the exports fill (DPHDanPriznanie2025.xml, DPHKontrolnyVykaz2025.xml in the default exports folder) ship
-    ''' with the installed program, not with these sources: the test writes bare ones.
+    ''' forms the exports fill (012 Default/Exporty: DPHDanPriznanie2025.xml, DPHKontrolnyVykaz2025.xml) ship with 012.
     ''' </summary>
     <Fact>
     Public Sub VykazDph_ZFaktury_RiadkyAKontrolnyVykaz_DoXml()
@@ -130,11 +129,7 @@ Public Class PuDphTesty
                         For Each r As tDphVykazRiadok In vykaz.Riadky
                             riadky(r.Definicia.Riadok) = r.Suma
                         Next
-                        ' The empty forms the exports fill, and the return's export as the print tree runs it.
-                        Dim vzory = s.AppData.Cesty.DefaultDir(Cesty.eTypDefault.Exporty, EnumDefDir.DefaultDir)
-                        IO.Directory.CreateDirectory(vzory)
-                        IO.File.WriteAllText(IO.Path.Combine(vzory, "DPHDanPriznanie2025.xml"), "<dokument><hlavicka><identifikacneCislo/><typDP/><zdanObd/><meno/><osoba/><adresa><tel/><fax/></adresa><opravnenaOsoba><tel/></opravnenaOsoba></hlavicka><telo/></dokument>")
-                        IO.File.WriteAllText(IO.Path.Combine(vzory, "DPHKontrolnyVykaz2025.xml"), "<KVDPH/>")
+                        ' The return's export as the print tree runs it.
                         Dim exportDP As New ExportToXmlDPH_DP(s.AppData)
                         exportDP.SetSourceObject(panel)
                         exportDP.RozhodniAkyXml(eTlacakTreeItemPuVystupy.dph_PokladnicnyDoklad, False)
