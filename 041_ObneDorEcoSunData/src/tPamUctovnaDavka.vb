@@ -170,8 +170,8 @@ Public Class tPamUctovnaDavka
             ' a second one.
             UctDoklad.Polozky.Recykluj()
         End If
-        UctDoklad.CisloDokladu = CisloDokladu
         UctDoklad.DruhDokladu = DruhDokladu
+        UctDoklad.CisloDokladu = CisloDokladu
         UctDoklad.ObdobieMesiac = Mesiac
         UctDoklad.Zauctovane = False
         UctDoklad.Davka = Davka
