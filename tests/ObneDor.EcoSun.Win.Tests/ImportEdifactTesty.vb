@@ -9,7 +9,7 @@ Imports ObneDor.EcoSun.Win.Fenrevel
 ''' module's menu (014 MenuOasis, Objednávky > Edifact: the bridge's option 23 "EdifactObjednavkyDosle", 002
 ''' SelneRix ImportIneEDIFACTobjednavky).
 ''' </summary>
-Public Class ImportEdifactIntrastatTesty
+Public Class ImportEdifactTesty
 
     ''' <summary>
     ''' An issued order (OBJ vystavené, tDokladOVPFD) to Cementáreň Ladce a.s. (EAN 8588000000024): 4 pieces of CEM-25
