@@ -142,7 +142,7 @@ Public Enum eAplikaciaTyp
     <Global.System.ComponentModel.Browsable(False)> ePodklady = 3038
     <Global.System.ComponentModel.Browsable(False)> VeldeTro = 3039
     <Global.System.ComponentModel.Browsable(False)> SUNWin = 3040
-    <Global.System.ComponentModel.Browsable(False)> PrijatieUhrady = 3041
+    PrijatieUhrady = Pu
     <Global.System.ComponentModel.Browsable(False)> Jedalen = 3042
     <Global.System.ComponentModel.Browsable(False)> SquerySun = 3043
     <Global.System.ComponentModel.Browsable(False)> ES = 3044

@@ -976,7 +976,7 @@ Public Enum eRocnaSposob
     <Global.System.ComponentModel.Browsable(False)> Aktualizacia = 1002
     <Global.System.ComponentModel.Browsable(False)> Inicializacia = 1003
     <Global.System.ComponentModel.Browsable(False)> Nic = 1004
-    <Global.System.ComponentModel.Browsable(False)> LabelControlPuvodnychSposob = 1005
+    LabelControlPuvodnychSposob = Nic
     <Global.System.ComponentModel.Browsable(False)> AktualizaciaRokData = 1006
     <Global.System.ComponentModel.Browsable(False)> pRocna = 1007
     <Global.System.ComponentModel.Browsable(False)> PrepocetRoka = 1008
