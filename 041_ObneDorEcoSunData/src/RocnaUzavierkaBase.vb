@@ -146,7 +146,7 @@ Public Class RocnaUzavierkaBase
 
         Dim tab = DajTabulku(ltyp)
         Dim ciel = Q(tab.NazovTabulky)
-        Dim zdroj = NazovZdroja(tab.NazovTabulky)
+        Dim zdroj = NazovZdroja(UowZdroj.GetClassInfo(ltyp).TableName)
         Dim aliasZ = $"{tab.NazovTabulky}_{RokZdroj}"
         Dim aliasC = $"{tab.NazovTabulky}_{RokCiel}"
 
@@ -220,7 +220,7 @@ Public Class RocnaUzavierkaBase
         End Select
     End Function
 
-    ''' <summary>The source year's table as the target's connection sees it.</summary>
+    ''' <summary>The source year's table (its name in the source year's dictionary) as the target's connection sees it.</summary>
     Private Function NazovZdroja(nazov As String) As String
         If RovnakaDatabaza() Then Return Q(nazov)
         Dim db = UowZdroj.Connection?.Database

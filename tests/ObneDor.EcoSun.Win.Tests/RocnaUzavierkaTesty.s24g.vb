@@ -12,7 +12,7 @@ Public Class RocnaUzavierkaTesty
     ''' year's record is made as in "Účtovné roky" and the main window switches into it. The year-end menu
     ''' (MenuRocnaUzavierka) runs the closing: 014 SpustajRocneUzavierky, 012's bridge option 11, FormRocnaPu, whose
     ''' "Spustiť ročnú uzávierku" is pressed with its options as they stand. "Denník" of MenuPU in the new year lists the
-    ''' opening batch: 211000 100 € debit, 411000 100 € credit; the new year's ledger (recounted by the
+    ''' opening batch (period 0): 211000 100 € debit, 411000 100 € credit, 701000 against them; the new year's ledger (recounted by the
     ''' closing's "Prepočet" option) opens 211000 at 100 €.
     ''' </summary>
     <Fact>
@@ -20,7 +20,8 @@ Public Class RocnaUzavierkaTesty
         Using s As New EcoSunStart()
             Dim pravidla As New List(Of String)
             Dim vDenniku As New List(Of String)
-            Dim rokZ, rokDo As String
+            Dim rokZ, rokDo, rokOkna As String
+            Dim hk211 As Decimal?
             Dim otvorena As Boolean
             Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
                 s.Spusti(
@@ -76,21 +77,11 @@ Public Class RocnaUzavierkaTesty
                             SpolocneAppDataEcoSun.NaplnZoznamRokov(uow, s.AppData)
                         End Using
                         okno.ZmenaObdobia($"{rokDo};1;{CInt(eAplikaciaTyp.Pu)}")
-                        Console.WriteLine($"ROT {s.AppData.ROT.AppRok.Rok} {s.AppData.ROT.Aplikacia}")
                         Using KedSaOtvori(Of FormRocnaPu)(Sub(f)
                                                               otvorena = True
-                                                              Console.WriteLine("FormRocnaPu: " & Prvok(Of Control)(f, "BLabelControl1").Text)
-                                                              Try
-                                                                  Prvok(Of Button)(f, "BSimpleButton2").PerformClick()
-                                                              Catch ex As Exception
-                                                                  Console.WriteLine("Ročná: " & ex.ToString())
-                                                              End Try
-                                                              Console.WriteLine("Priebeh: " & Prvok(Of Control)(f, "BMemoEditImport").Text)
+                                                              Prvok(Of Button)(f, "BSimpleButton2").PerformClick()
                                                               If f.Visible Then f.Close()
                                                           End Sub)
-                            Dim hlidac As New Timer With {.Interval = 20000}
-                            AddHandler hlidac.Tick, Sub() Console.WriteLine("Otvorené: " & String.Join(", ", Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Visible).Select(Function(x) x.GetType.Name & " " & x.Text)))
-                            hlidac.Start()
                             Dim rocna As New MenuRocnaUzavierka(okno)
                             rocna.BarManager.Items("BarButtonItemUzavierka").PerformClick()
                         End Using
@@ -99,20 +90,21 @@ Public Class RocnaUzavierkaTesty
                         Dim view = DirectCast(dennik.Controls.Find("UPanelGridDennik", True).First(), uPanelGrid).GridView
                         For i = 0 To view.RowCount - 1
                             Dim r = DirectCast(view.GetRow(i), tDennik)
-                            vDenniku.Add(String.Format(Globalization.CultureInfo.InvariantCulture, "{0} {1:0.00} {2:0.00}", r.Ucet?.Ucet, r.MaDat, r.Dal))
+                            vDenniku.Add(String.Format(Globalization.CultureInfo.InvariantCulture, "{0} {1:0.00} {2:0.00} {3}", r.Ucet?.Ucet, r.MaDat, r.Dal, r.ObdobieMesiac))
                         Next
+                        rokOkna = okno.AplikaciaData.ROT.AppRok.Rok
+                        Using uow As New UnitOfWorkEcoSun(okno.AplikaciaData)
+                            hk211 = uow.FindObject(Of tHlavnaKniha)(CriteriaOperator.Parse("Ucet.Ucet = '211000'"))?.MaDat00
+                        End Using
                     End Sub)
             End Using
-            Console.WriteLine(String.Join(" | ", s.Hlasky))
             Assert.Empty(pravidla)
             Assert.True(otvorena, "the year-end window did not open")
-            Assert.Contains("211000 100.00 0.00", vDenniku)
-            Assert.Contains("411000 0.00 100.00", vDenniku)
-            Using uow As New UnitOfWorkEcoSun(s.AppData)
-                Assert.Equal(rokDo, s.AppData.ROT.AppRok.Rok)
-                Assert.NotNull(uow.FindObject(Of tUctovnyRok)(CriteriaOperator.Parse("Nazov = ?", rokDo)))
-                Assert.Equal(100D, uow.FindObject(Of tHlavnaKniha)(CriteriaOperator.Parse("Ucet.Ucet = '211000'")).MaDat00)
-            End Using
+            Assert.Contains("211000 100.00 0.00 0", vDenniku)
+            Assert.Contains("411000 0.00 100.00 0", vDenniku)
+            Assert.Contains("701000 0.00 100.00 0", vDenniku)
+            Assert.Equal(rokDo, rokOkna)
+            Assert.Equal(100D, hk211)
         End Using
     End Sub
 End Class

@@ -19,6 +19,8 @@ Public Class Opravnenia
         VytvorCiselnikOpravneniAgenda(luow)
         ' The BI module's right the main window asks for before it offers the BI overviews (InitMdiOknaBI).
         Opravnenie.VytvorTypOpravnenia(luow, eAplikaciaTyp.BI, "PristupAgendaBI", "Prístup do agendy BI", "BI", ePristup.Povolené)
+        ' The PU year-end run's right (012 FormRocnaPu enables its start button by it); refused for a new group.
+        Opravnenie.VytvorTypOpravnenia(luow, eAplikaciaTyp.Pu, "PU_AktualizaciaRoka", "Aktualizácia roka", "Funkcie")
         ' Removal runs after registration in the same unit of work, so the delete call comes last.
         ' If a code listed in VymazNepouzivaneOpravnenia were also added to
         ' VytvorCiselnikOpravneniAgenda, every run would create it and then delete it again.
