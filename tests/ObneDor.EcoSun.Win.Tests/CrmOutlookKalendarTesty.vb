@@ -9,7 +9,7 @@ Public Class CrmOutlookKalendarTesty
     ''' <summary>
     ''' Outlook's calendar holds "Obhliadka u zákazníka". CRM -> Kalendár: a meeting entered as CrmKalendarOknaTesty
     ''' enters it, then the Outlook button and Synchronizovať. Outlook holds the meeting; the Outlook item comes in as a
-    ''' calendar task at its time.
+    ''' calendar task of the user at its time.
     ''' </summary>
     <Fact>
     Public Sub OutlookKalendar_Synchronizacia_SchodzkaIdeDoOutlookuAPolozkaDoKalendara()
@@ -57,6 +57,7 @@ Public Class CrmOutlookKalendarTesty
                 Assert.Equal(den.AddHours(14), prisla.Termin)
                 Assert.Equal(den.AddHours(15), prisla.TerminDo)
                 Assert.Equal("Zvolen", prisla.Miesto)
+                Assert.Equal(s.AppData.AktualnyUzivatel.Oid, prisla.Zodpovedny?.Oid)
             End Using
         End Using
     End Sub
