@@ -617,6 +617,9 @@ namespace DevExpress.XtraGrid.Views.Base
             focusedRowHandle = value;
             if (!OptionsSelection.MultiSelect || !force || selected.Count == 0) { selected.Clear(); if (IsValidRowHandle(value)) selected.Add(value); }
             OnFocusedRowShown();
+            // As in the grid: the form's current row (CurrencyManager) of the DataSource whose rows are shown follows a focus move
+            // (a reload of the rows leaves it to the CurrencyManager's own list handling), so editors bound to that source show the focused row.
+            if (!force && GridControl?.MainView == this && GetRow(value) is object row && GridControl.BindingContext?[GridControl.DataSource] is CurrencyManager cm && cm.List.IndexOf(row) is int i && i >= 0 && cm.Position != i) cm.Position = i;
             if (prev != value)
             {
                 FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(prev, value));

@@ -110,7 +110,8 @@ namespace DevExpress.Xpo
         }
         // An association's reference set or cleared on a loaded collection: XPO tells the collection's binding (a grid over it shows the row).
         internal void AddInternal(object o) { if (!items.Contains(o)) { items.Add(o); ListChanged?.Invoke(this, new ListChangedEventArgs(ListChangedType.ItemAdded, items.IndexOf(o))); } }
-        internal void RemoveInternal(object o) { if (items.Remove(o)) ListChanged?.Invoke(this, new ListChangedEventArgs(ListChangedType.Reset, -1)); }
+        // A removal is told as XPO tells it, the row deleted at its index (a binding's current row after it moves back).
+        internal void RemoveInternal(object o) { var i = items.IndexOf(o); if (i < 0) return; items.RemoveAt(i); ListChanged?.Invoke(this, new ListChangedEventArgs(ListChangedType.ItemDeleted, i)); }
         protected IList<object> Visible
         {
             get
