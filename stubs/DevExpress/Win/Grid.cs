@@ -134,7 +134,7 @@ namespace DevExpress.XtraGrid
         public GridControl()
         {
             LookAndFeel = new LookAndFeel.UserLookAndFeel(this);
-            Dgv = new DataGridView
+            Dgv = new RowsDisplay
             {
                 Dock = DockStyle.Fill, VirtualMode = true, AllowUserToAddRows = false, AllowUserToDeleteRows = false, RowHeadersWidth = 24,
                 SelectionMode = DataGridViewSelectionMode.FullRowSelect, AutoGenerateColumns = false, ReadOnly = true, MultiSelect = false,

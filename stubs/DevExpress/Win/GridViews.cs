@@ -619,7 +619,8 @@ namespace DevExpress.XtraGrid.Views.Base
             OnFocusedRowShown();
             // As in the grid: the form's current row (CurrencyManager) of the DataSource whose rows are shown follows a focus move
             // (a reload of the rows leaves it to the CurrencyManager's own list handling), so editors bound to that source show the focused row.
-            if (!force && GridControl?.MainView == this && GetRow(value) is object row && GridControl.BindingContext?[GridControl.DataSource] is CurrencyManager cm && cm.List.IndexOf(row) is int i && i >= 0 && cm.Position != i) cm.Position = i;
+            // Only a manager the form already holds (editors bound to the source made it) is moved, none is made for a grid alone.
+            if (!force && GridControl?.MainView == this && GetRow(value) is object row && GridControl.BindingContext is BindingContext bc && bc.Contains(GridControl.DataSource) && bc[GridControl.DataSource] is CurrencyManager cm && cm.List.IndexOf(row) is int i && i >= 0 && cm.Position != i) cm.Position = i;
             if (prev != value)
             {
                 FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(prev, value));
