@@ -176,7 +176,7 @@ Public Class ImportExportTesty
     End Sub
 
     ''' <summary>The next folder dialog (the framework's FolderBrowserDialog) is answered with OK on the folder it offers.</summary>
-    Private Shared Function KedSaPytaAdresar() As Timer
+    Friend Shared Function KedSaPytaAdresar() As Timer
         Dim sledovac As New Timer With {.Interval = 150}
         AddHandler sledovac.Tick,
             Sub()
