@@ -659,7 +659,8 @@ namespace DevExpress.Xpo
                     {
                         prepared.Add(o);
                         if (o is PersistentBase pbo) pbo.isSaving = true;
-                        if (!IsObjectMarkedDeleted(o)) (o as IXPObject)?.OnSaving();
+                        // a deferred-deleted object (GCRecord set) is saved too, and XPO calls its OnSaving (041 tDokladFS posts its deleted items back off the cards there)
+                        (o as IXPObject)?.OnSaving();
                         OnObjectSaving(new ObjectManipulationEventArgs(this, o));
                     }
                 }
