@@ -140,6 +140,6 @@ Partial Public Class tKartaStavVyrobnyPrikaz
     Protected Overrides Function GetPolSum(Optional in_datum As Date = Nothing) As IQueryable(Of PolSum)
         Dim kartaOid As Guid = Karta.Oid
         Dim prikazOid As Guid = VyrobnyPrikaz.Oid
-        Return SumyPoloziek(New XPQuery(Of tPolFS)(Uow).AsQueryable().Where(Function(p) p.SkladKarta.Oid = kartaOid And p.DokladFS.VyrobnyPrikaz.Oid = prikazOid), in_datum)
+        Return SumyPoloziek(New XPQuery(Of tPolFS)(Uow).AsQueryable().Where(Function(p) p.SkladKarta.Oid = kartaOid AndAlso p.DokladFS.VyrobnyPrikaz IsNot Nothing AndAlso p.DokladFS.VyrobnyPrikaz.Oid = prikazOid), in_datum)
     End Function
 End Class

@@ -111,9 +111,9 @@ Public Class VyrobaGenerovatPrijemHVCiastocne
     Private Sub InicializaciaStlpecMnozstvo()
         Dim vColumn As GridColumn = PanelGridPolozky.GridView.Columns("MnozstvoCiastocne")
 
-        vColumn.Caption = "Príjem z výroby"
-
         If vColumn Is Nothing Then Return
+
+        vColumn.Caption = "Príjem z výroby"
         RepositoryStlpecMnozstvo.Buttons.Clear()
         RepositoryStlpecMnozstvo.Name = "RICE_" & vColumn.FieldName.Replace(".", "_")
         RepositoryStlpecMnozstvo.Appearance.BackColor = Skin.GetFarbaFocusedControl
