@@ -13,7 +13,7 @@ Public Class VtzProtokolTesty
     ''' the date and the defect. Back in the grid, Harmonogram revízií with the organization writes the schedule's xlsx
     ''' (the file dialog that offers to open it is cancelled): its row of the device holds the number and the next term.
     ''' </summary>
-    <Fact(Skip:="Unfinished: the PHP report's preview (ReportPrehladBase over rptReviznaSpravaPHP_PravidelnaPrehliadka) does not open yet, and the schedule writes no xlsx for a device without inspection definitions")>
+    <Fact>
     Public Sub OknoPHP_RevizneSpravaDoPdf_HarmonogramDoXlsx()
         Using s As New EcoSunStart()
             Dim pdf = Path.Combine(s.Adresar, "RS-PHP-0099.pdf")
@@ -27,7 +27,13 @@ Public Class VtzProtokolTesty
                             Dim typ As New tDruhZariadeniaPHP(uow) With {.Popis = "Vodný 9 l"}
                             Dim druh As New tDruhNedostatku(uow) With {.KodNedostatku = "N-07", .PopisNedostatku = "Poškodená hadica", .DruhVtz = EnumDruhVTZ.PHP}
                             Dim kind As New tDruhPrehliadky(uow) With {.Nazov = "Pravidelná prehliadka", .DruhVtz = EnumDruhVTZ.PHP}
+                            ' The catalog's definition (kind, executor, yearly), which the device's definition takes.
+                            Dim vyk As New tVykonavatelPrehliadky(uow) With {.Vykonavatel = "Revízny technik"}
+                            Dim def As New tCisDefiniciePrehliadky(uow) With {.Popis = "Ročná prehliadka PHP", .DruhVtz = EnumDruhVTZ.PHP, .DruhPrehliadky = kind, .VykonavatelPrehliadky = vyk, .Interval = 12, .Mierka = eMierka.Mesiace}
+                            ' The own company, which the settings (parGlobalneVlastnaOrg) choose; the reports need it.
+                            Dim firma As New tOrganizacia(uow) With {.Nazov = "Hasiaci servis s.r.o."}
                             uow.CommitChanges()
+                            s.AppData.Nastavenia.Global.VlastnaOrganizacia = s.AppData.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
                         End Using
                         s.AppData.SpolocneAppData.Moduly.Vtz = True
                         s.AppData.Nastavenia.Global.VtzModulyPrehliadky = True
@@ -50,6 +56,17 @@ Public Class VtzProtokolTesty
                                 Zadaj(f, "BDateEditDatumVyroby", New Date(2025, 10, 1))
                                 Zadaj(f, "BLookUpEditXnoDruhZariadenia", f.EditUnitOfWork.FindObject(GetType(tDruhZariadeniaPHP), CriteriaOperator.Parse("Popis = ?", "Vodný 9 l")))
                                 f.BarButtonItemUloz.PerformClick()
+                                ' The device's inspection definition (Definície prehliadok, Nový): the catalog's yearly inspection.
+                                Using KedSaOtvori(Of EditDefiniciaPrehliadky)(
+                                    Sub(d)
+                                        Zadaj(d, "BLookUpEditXnoPrehliadka1", d.EditUnitOfWork.FindObject(GetType(tCisDefiniciePrehliadky), CriteriaOperator.Parse("Popis = ?", "Ročná prehliadka PHP")))
+                                        Zadaj(d, "BTextInterval", 12)
+                                        Zadaj(d, "BImageComboBoxEditMierka", eMierka.Mesiace)
+                                        d.BarButtonItemUlozZavri.PerformClick()
+                                    End Sub)
+                                    Prvok(Of uPanelGrid)(f, "UPanelGridDefiniciaPrehliadok").BarButtonItemNovy.PerformClick()
+                                    Cakaj(Function() If(Not Application.OpenForms.OfType(Of EditDefiniciaPrehliadky)().Any(Function(x) x.Visible), "zatvorene", Nothing))
+                                End Using
                                 Dim prehliadky = Prvok(Of uPanelGrid)(f, "UPanelGridPrehliadky1")
                                 Using KedSaOtvori(Of EditPrehliadka)(
                                     Sub(p)
@@ -94,6 +111,8 @@ Public Class VtzProtokolTesty
                             panel.BarButtonItemNovy.PerformClick()
                             Cakaj(Function() If(Not Application.OpenForms.OfType(Of EditPHPV3)().Any(Function(x) x.Visible), "zatvorene", Nothing))
                         End Using
+                        ' Generovať prehliadky on the device: the done inspection joins the definition, the next one is planned.
+                        panel.BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = "BarGenerovatPrehliadky").PerformClick()
                         ' The schedule: the window offers the focused device's organization; Harmonogram writes the xlsx and offers to open it.
                         Using KedSaOtvori(Of Global.ObneDor.SelneRix.Win.Vtz.EditVyberHarmonogramRevizii)(
                             Sub(h)
@@ -107,8 +126,9 @@ Public Class VtzProtokolTesty
                         End Using
                     End Sub)
             End Using
-            Assert.True(nahlad, "the report's preview did not open")
+            Assert.True(nahlad, "the report's preview did not open: " & String.Join(" | ", s.Hlasky))
             Assert.True(harmonogram, "the schedule's window did not open")
+            Assert.DoesNotContain("Neexistuje žiadna plánovaná revízia na nasledujúcich 10 rokov !", s.Hlasky)
             Dim text As String
             Using d = UglyToad.PdfPig.PdfDocument.Open(pdf)
                 text = String.Join(" ", d.GetPages().Select(Function(x) x.Text))
