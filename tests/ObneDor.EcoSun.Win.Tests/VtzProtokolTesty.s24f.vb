@@ -6,17 +6,19 @@ Imports ObneDor.EcoSun.Win.Vtz
 Public Class VtzProtokolTesty
 
     ''' <summary>
-    ''' "PHP" opened as in VtzNedostatokTesty; a new device (Uložiť), its done inspection of the kind "Pravidelná prehliadka"
+    ''' "PHP" opened as in VtzNedostatokTesty; a new device (Uložiť; it takes the catalog's yearly inspection as its definition), its done inspection of the kind "Pravidelná prehliadka"
     ''' (Dokončená, date, kind; Uložiť a zavrieť), opened again (Oprava): a defect (EditNedostatok), then Revízna správa,
     ''' which for an extinguisher opens the report preview of rptReviznaSpravaPHP_PravidelnaPrehliadka (shipped in
     ''' Default\Reporty); its PDF export writes the file, whose text holds the device's number, the organization, the kind,
-    ''' the date and the defect. Back in the grid, Harmonogram revízií with the organization writes the schedule's xlsx
-    ''' (the file dialog that offers to open it is cancelled): its row of the device holds the number and the next term.
+    ''' the date and the defect. Back in the grid, Generovať prehliadky joins the done inspection to the definition and plans
+    ''' the next one; Harmonogram revízií with the organization writes the schedule's xlsx (the file dialog that offers to
+    ''' open it is cancelled): its row of the device holds the number and the date of the last inspection.
     ''' </summary>
     <Fact>
     Public Sub OknoPHP_RevizneSpravaDoPdf_HarmonogramDoXlsx()
         Using s As New EcoSunStart()
             Dim pdf = Path.Combine(s.Adresar, "RS-PHP-0099.pdf")
+            Dim xlsx = Path.Combine(s.Adresar, "Harmonogram.xlsx")
             Dim nahlad As Boolean = False
             Dim harmonogram As Boolean = False
             Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
@@ -27,7 +29,7 @@ Public Class VtzProtokolTesty
                             Dim typ As New tDruhZariadeniaPHP(uow) With {.Popis = "Vodný 9 l"}
                             Dim druh As New tDruhNedostatku(uow) With {.KodNedostatku = "N-07", .PopisNedostatku = "Poškodená hadica", .DruhVtz = EnumDruhVTZ.PHP}
                             Dim kind As New tDruhPrehliadky(uow) With {.Nazov = "Pravidelná prehliadka", .DruhVtz = EnumDruhVTZ.PHP}
-                            ' The catalog's definition (kind, executor, yearly), which the device's definition takes.
+                            ' The catalog's yearly inspection of extinguishers, which a new device takes as its definition (EditPHPV3).
                             Dim vyk As New tVykonavatelPrehliadky(uow) With {.Vykonavatel = "Revízny technik"}
                             Dim def As New tCisDefiniciePrehliadky(uow) With {.Popis = "Ročná prehliadka PHP", .DruhVtz = EnumDruhVTZ.PHP, .DruhPrehliadky = kind, .VykonavatelPrehliadky = vyk, .Interval = 12, .Mierka = eMierka.Mesiace}
                             ' The own company, which the settings (parGlobalneVlastnaOrg) choose; the reports need it.
@@ -56,17 +58,6 @@ Public Class VtzProtokolTesty
                                 Zadaj(f, "BDateEditDatumVyroby", New Date(2025, 10, 1))
                                 Zadaj(f, "BLookUpEditXnoDruhZariadenia", f.EditUnitOfWork.FindObject(GetType(tDruhZariadeniaPHP), CriteriaOperator.Parse("Popis = ?", "Vodný 9 l")))
                                 f.BarButtonItemUloz.PerformClick()
-                                ' The device's inspection definition (Definície prehliadok, Nový): the catalog's yearly inspection.
-                                Using KedSaOtvori(Of EditDefiniciaPrehliadky)(
-                                    Sub(d)
-                                        Zadaj(d, "BLookUpEditXnoPrehliadka1", d.EditUnitOfWork.FindObject(GetType(tCisDefiniciePrehliadky), CriteriaOperator.Parse("Popis = ?", "Ročná prehliadka PHP")))
-                                        Zadaj(d, "BTextInterval", 12)
-                                        Zadaj(d, "BImageComboBoxEditMierka", eMierka.Mesiace)
-                                        d.BarButtonItemUlozZavri.PerformClick()
-                                    End Sub)
-                                    Prvok(Of uPanelGrid)(f, "UPanelGridDefiniciaPrehliadok").BarButtonItemNovy.PerformClick()
-                                    Cakaj(Function() If(Not Application.OpenForms.OfType(Of EditDefiniciaPrehliadky)().Any(Function(x) x.Visible), "zatvorene", Nothing))
-                                End Using
                                 Dim prehliadky = Prvok(Of uPanelGrid)(f, "UPanelGridPrehliadky1")
                                 Using KedSaOtvori(Of EditPrehliadka)(
                                     Sub(p)
@@ -120,6 +111,8 @@ Public Class VtzProtokolTesty
                                 Using ZavriDialogSuboru()
                                     Prvok(Of Button)(h, "BSimpleButtonHarmonogram").PerformClick()
                                 End Using
+                                ' The program clears its temporary folder when it closes: the schedule is kept aside.
+                                File.Copy(Directory.GetFiles(s.AppData.Cesty.Temp, "Harmonogram revízií_Základná škola Detva.xlsx", SearchOption.AllDirectories).Single(), xlsx)
                                 h.Close()
                             End Sub)
                             panel.BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem)().First(Function(b) b.Name = "BarHarmonogramRevizii").PerformClick()
@@ -136,7 +129,6 @@ Public Class VtzProtokolTesty
             For Each cast In {"PHP-0099", "Základná škola Detva", "Pravidelná prehliadka", "11.12.2026", "Poškodená hadica pri ventile"}
                 Assert.Contains(cast, text)
             Next
-            Dim xlsx = Directory.GetFiles(s.AppData.Cesty.Temp, "Harmonogram revízií_Základná škola Detva.xlsx", SearchOption.AllDirectories).Single()
             Using wb As New ClosedXML.Excel.XLWorkbook(xlsx)
                 Dim ws = wb.Worksheet("Harmonogram revízií")
                 Assert.Equal("Základná škola Detva", ws.Cell(2, 3).GetString())
