@@ -31,6 +31,7 @@ Public Class Opravnenie
         {"PovolitHromadnuZmenu", "Hromadná zmena"},
         {"PovolitOpravuSpolocnychPohladov", "Oprava spoločných pohľadov"},
         {"ExportDoExcelu", "Export do Excelu"},
+        {"ImportSXLS", "Import z Excelu"},
         {"Zalohovanie", "Zálohovanie"},
         {"VolbaDalsie", "Ďalšie voľby"},
         {"HlavneNastavenia", "Hlavné nastavenia"}}

@@ -476,7 +476,8 @@ Public Module SpolFun
         NaplnPicker(lEditor, dt, "Rok", lRok)
     End Sub
 
-    ''' <summary>Fills the picker with the periods 1..(count of the year's periods), with period 0 (opening state) when lSNulovym.</summary>
+    ''' <summary>Fills the picker with the periods 1..(count of the year's periods), with period 0 (opening state) when lSNulovym. A period 0
+    ''' without that row ("shows all periods", as its callers say) chooses none.</summary>
     Public Sub NastavObdobia(ByRef dt As DataTable, ByVal lEditor As Object, ByVal lObdobie As Integer, ByVal lSNulovym As Boolean, Optional ByVal lAppRok As AppRok = Nothing)
         dt = New DataTable("Obdobia")
         dt.Columns.Add("Obdobie", GetType(Integer))
@@ -486,7 +487,7 @@ Public Module SpolFun
         For i = 1 To pocet
             dt.Rows.Add(i, If(lAppRok Is Nothing, i.ToString("00"), lAppRok.PopisObdobia(i)))
         Next
-        NaplnPicker(lEditor, dt, "Obdobie", lObdobie)
+        NaplnPicker(lEditor, dt, "Obdobie", If(lObdobie = 0 AndAlso Not lSNulovym, Nothing, CObj(lObdobie)))
     End Sub
 
     ''' <summary>The year item's tooltip tells the year and period worked in.</summary>
