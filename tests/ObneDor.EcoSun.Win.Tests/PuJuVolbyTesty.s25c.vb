@@ -29,9 +29,17 @@ Public Class PuJuVolbyTesty
                         For Each v In {"BarButtonItemImpVfpPU ImportWinPU2", "BarPUVystupy TlacakForm", "BarButtonItemUzatvaraciaDavka GridUzatvaraciaDavka",
                                        "BarButtonItemXLS2Pu GridImportXLSNovy", "BarPUMajetokGenDavky FormGenerovanieUctDavkyMajetok",
                                        "BarPUDPHVypocetKK FormGenerDokladKK", "BarPUPokladnaGenDavky FormGenerovanieUctDavkyPu",
-                                       "BarPUBankaGenDavky FormGenerovanieUctDavkyPu", "BarButtonItemIneImportyPokladnaXml ImportIneXml_LorvezoPok",
-                                       "BarButtonItemIneImportyDennikXML ImportIneXml_LorvezoDen", "BarButtonItemIneImportyDennikCSV ImportIneXstation_Den"}
+                                       "BarPUBankaGenDavky FormGenerovanieUctDavkyPu"}
                             otvorene.Add(Otvor(menu.BarManager.Items(v.Split(" "c)(0)), v.Split(" "c)(1)))
+                        Next
+                        ' The other imports need a file: in each, the file field's button opens the file dialog.
+                        For Each v In {"BarButtonItemIneImportyPokladnaXml ImportIneXml_LorvezoPok", "BarButtonItemIneImportyDennikXML ImportIneXml_LorvezoDen",
+                                       "BarButtonItemIneImportyDennikCSV ImportIneXstation_Den"}
+                            otvorene.Add(Otvor(Sub() menu.BarManager.Items(v.Split(" "c)(0)).PerformClick(), v.Split(" "c)(1),
+                                               Sub(f)
+                                                   Dim subor = Prvok(Of DevExpress.XtraEditors.ButtonEdit)(f, "BButtonEditSubor")
+                                                   subor.PerformClick(subor.Properties.Buttons(0))
+                                               End Sub))
                         Next
                         ' The closing exchange differences' window, its posting settings button (options 20 and 21).
                         For Each v In {"BarButtonItemZKRpokladne GridPokladna", "BarButtonItemZKRbanky GridBanka"}
@@ -47,8 +55,8 @@ Public Class PuJuVolbyTesty
                     End Sub)
             End Using
             Assert.Equal({"ImportWinPU2", "TlacakForm", "GridUzatvaraciaDavka", "GridImportXLSNovy", "FormGenerovanieUctDavkyMajetok",
-                          "FormGenerDokladKK", "FormGenerovanieUctDavkyPu", "FormGenerovanieUctDavkyPu", "ImportIneXml_LorvezoPok",
-                          "ImportIneXml_LorvezoDen", "ImportIneXstation_Den", "GridPokladna", "GridBanka"}, otvorene)
+                          "FormGenerDokladKK", "FormGenerovanieUctDavkyPu", "FormGenerovanieUctDavkyPu", "ImportIneXml_LorvezoPok + súbor",
+                          "ImportIneXml_LorvezoDen + súbor", "ImportIneXstation_Den + súbor", "GridPokladna", "GridBanka"}, otvorene)
         End Using
     End Sub
 
@@ -85,7 +93,8 @@ Public Class PuJuVolbyTesty
         Return Otvor(Sub() polozka.PerformClick(), typ)
     End Function
 
-    Private Shared Function Otvor(klik As Action, typ As String) As String
+    ''' <summary>As above; dalej (when given) runs in the window first, and a file dialog it opens is named and cancelled.</summary>
+    Private Shared Function Otvor(klik As Action, typ As String, Optional dalej As Action(Of Form) = Nothing) As String
         Dim vysledok As String = Nothing
         Dim sledovac As New Timer With {.Interval = 200}
         AddHandler sledovac.Tick,
@@ -95,6 +104,21 @@ Public Class PuJuVolbyTesty
                 sledovac.Stop()
                 vysledok = typ
                 Console.WriteLine("Okno: " & typ & " """ & f.Text & """")
+                If dalej IsNot Nothing Then
+                    Using dialog As New Timer With {.Interval = 200}
+                        AddHandler dialog.Tick,
+                            Sub()
+                                Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().Name = "DialogForm")
+                                If d Is Nothing Then Return
+                                dialog.Stop()
+                                vysledok &= " + súbor"
+                                Console.WriteLine("Dialóg: """ & d.Text & """")
+                                d.Close()
+                            End Sub
+                        dialog.Start()
+                        dalej(f)
+                    End Using
+                End If
                 f.Close()
             End Sub
         sledovac.Start()
