@@ -572,7 +572,8 @@ Public Enum eAkeZaznamyGridu
     Nedefinovane = Ziadne
     Ziaden = Ziadne
     <Global.System.ComponentModel.Browsable(False)> PracovnyPomer = 1001
-    <Global.System.ComponentModel.Browsable(False)> akeXZaznamov = 1002
+    ' The journal print's "Aktuálny (vybrané záznamy)" (TlacakPuUctovnyPredpis prints the marked rows' documents).
+    akeXZaznamov = AktualnyZaznam
     Sfokusovane_oznacene = AktualnyZaznam
     Vlastne_oznacene = OznaceneZaznamy
     Selected = OznaceneZaznamy
