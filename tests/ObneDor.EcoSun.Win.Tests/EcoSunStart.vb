@@ -17,13 +17,14 @@ Public NotInheritable Class EcoSunStart
     ''' <summary>The texts of the message boxes the start showed.</summary>
     Public ReadOnly Hlasky As New List(Of String)
 
-    Public Sub New()
+    ''' <summary>sluzby: the program's services as 039 modMain hands them (New EcoSunServices); without them the jobs that need them do not start.</summary>
+    Public Sub New(Optional sluzby As IEcoSunServices = Nothing)
         Directory.CreateDirectory(Adresar)
         povodnyAdresar = Directory.GetCurrentDirectory()
         Directory.SetCurrentDirectory(Adresar)
         Global.ObneDor.EcoSun.Exe.MostikyDataMain.InitInstance()
         Dim hlavny As New AplikaciaMainEcoSun()
-        Dim spustac As New SpustacieParametreEcoSun(Licencie.DefaultModul, hlavny, Nothing)
+        Dim spustac As New SpustacieParametreEcoSun(Licencie.DefaultModul, hlavny, sluzby)
         Global.ObneDor.EcoSun.Exe.MostikyWinMain.InitInstance()
         AppData = New AplikaciaDataEcosun(Licencie.DefaultModul, New SpolocneAppDataEcoSun())
         AppData.AplikaciaCfg.CestaDatoveProstredia = Adresar
@@ -34,7 +35,7 @@ Public NotInheritable Class EcoSunStart
         ' The user's language, which the log-in form switches on (036 SpravaDatovehoProstredia.DPPrihlasenie); the
         ' automatic log-in does not, so it runs in the machine's culture, Slovak where the program is used.
         AplikaciaWin.ZapniCultureInfo(AppData.SpolocneAppBase.SkratkaJazyka)
-        AppWin = New AplikaciaWinEcoSun(AppData, New SpolocneAppWinEcoSun)
+        AppWin = New AplikaciaWinEcoSun(AppData, New SpolocneAppWinEcoSun, sluzby)
         hlavny.AddToDict(AppData.StartRot, AppWin)
         hlavny.ROTDict = AppData.ROTDict
         AppWin.oAplikaciaMain = hlavny
