@@ -9,17 +9,19 @@ Public Class VtzVzhladTesty
     ''' The settings page (014 parVtz) binds TypVzhladuVTZ and frmParametre saves it with Nastavenia.Ulozit; the test
     ''' stores 1 so, then the main window registers the module's windows (InicializujEditForm, InitMdiOkna) and opens
     ''' "PHP" from the VTZ menu: GridZariadeniePHP. Nový there opens EditPHP; the user enters the register number,
-    ''' organization and responsible person and presses Uložiť a zavrieť. The device is then in the database.
+    ''' organization, responsible person, the two dates and the type and presses Uložiť a zavrieť. The device is then in the database.
     ''' </summary>
     <Fact>
     Public Sub Vzhlad1_OknoPHP_NovyPristroj_UlozisaDoDatabazy()
         Using s As New EcoSunStart()
             Dim editOtvoreny As Boolean = False
-            Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
+            Dim pravidla As New List(Of String)
+            Using p = ZachytPravidla(pravidla), z = KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
                 s.Spusti(
                     Sub(okno)
                         Using uow As New UnitOfWorkEcoSun(s.AppData)
                             Dim org As New tOrganizacia(uow) With {.Nazov = "Hasičská stanica Brezno"}
+                            Dim typ As New tDruhZariadeniaPHP(uow) With {.Popis = "Snehový 5 kg"}
                             uow.CommitChanges()
                         End Using
                         s.AppData.Nastavenia.Global.TypVzhladuVTZ = enumTypVzhladuVTZ.verzia2
@@ -37,6 +39,9 @@ Public Class VtzVzhladTesty
                                 Zadaj(f, "BTextEditEvidCislo", "PHP-0107")
                                 Zadaj(f, "BGridLookUpEditXnoOrganizacia", f.EditUnitOfWork.FindObject(GetType(tOrganizacia), CriteriaOperator.Parse("Nazov = ?", "Hasičská stanica Brezno")))
                                 Zadaj(f, "BLookUpEditXnoZodpovedny", New DevExpress.Xpo.XPCollection(Of Fw.Data.tUzivatel)(f.EditUnitOfWork).First())
+                                Zadaj(f, "BDateEditDatumZaradenia", New Date(2026, 4, 7))
+                                Zadaj(f, "BDateEditDatumVyroby", New Date(2025, 10, 1))
+                                Zadaj(f, "BLookUpEditXnoDruhZariadenia", f.EditUnitOfWork.FindObject(GetType(tDruhZariadeniaPHP), CriteriaOperator.Parse("Popis = ?", "Snehový 5 kg")))
                                 f.BarButtonItemUlozZavri.PerformClick()
                             End Sub)
                             panel.BarButtonItemNovy.PerformClick()
@@ -45,6 +50,7 @@ Public Class VtzVzhladTesty
                     End Sub)
             End Using
             Assert.True(editOtvoreny, "EditPHP did not open")
+            Assert.Empty(pravidla)
             Using uow As New UnitOfWorkEcoSun(s.AppData)
                 Dim php = New DevExpress.Xpo.XPCollection(Of tVtzZariadeniePHP)(uow).FirstOrDefault(Function(o) o.EvidencneCislo = "PHP-0107")
                 Assert.NotNull(php)
