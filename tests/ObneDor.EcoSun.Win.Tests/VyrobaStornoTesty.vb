@@ -4,8 +4,8 @@ Imports ObneDor.EcoSun.Win.Fenrevel
 
 ''' <summary>
 ''' Undoing production's material transfer (002 uPanelGridVyrobnyPrikaz "Odradiť", Vyroba.ZrusitVydajMaterialu), after the
-''' transfer made as VyrobaMaterialTesty makes it, and its correction run ("Ručné dovybavenie (korekcia)", 002 FormKorekciaVP,
-''' uPanelGridVyrobnyPrikaz.Korekcia). The list shows these in the set-ups that use them (Zalsania, Rallevik).
+''' transfer made as VyrobaMaterialTesty makes it (its correction run: VyrobaKorekciaTesty). The list shows it in the set-ups
+''' that use it (Zalsania, Rallevik).
 ''' </summary>
 Public Class VyrobaStornoTesty
 
@@ -46,87 +46,12 @@ Public Class VyrobaStornoTesty
         End Using
     End Sub
 
-    ''' <summary>
-    ''' Rallevik's set-up (its dictionary members taken at the start), partial receipts allowed. The 8 sheets transferred for
-    ''' an order of 4; "Príjem HV" receives 3 of the 4 (and takes their 6 sheets off "Výroba"); the list opened again,
-    ''' "Ručné dovybavenie (korekcia)", Uložiť, the correction's transfer dialog, "Generovať": a 253-00 transfer of -2 sheets
-    ''' (the 2 not used) goes back, the order is closed (V, the last piece as correction); the sheet's card holds 14, its card
-    ''' on "Výroba" 0, the product's card 3.
-    ''' </summary>
-    <Fact>
-    Public Sub VyrobnyPrikaz_KorekciaMaterialu()
-        Dim d As Udaje = Nothing
-        Dim pravidla As New List(Of String)
-        Using s As New EcoSunStart()
-            s.AppData.SpolocneAppData.Rallevik = True
-            Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
-                s.Spusti(
-                    Sub(okno)
-                        d = Priprav(s)
-                        s.AppData.Nastavenia.GlobalOasis.VpPovolitCiastocneVybavenie = True
-                        ' The order of 4 as the program makes one (002 Vyroba.GenerujVP): the order form's item list commits
-                        ' the form's unit of work on each focus change in this set-up, which the form refuses.
-                        Using uow As New UnitOfWorkEcoSun(s.AppData)
-                            Dim vp As New tVyrobnyPrikaz(uow) With {.Typ = uow.GetObjectByKey(Of tDokladTyp)(d.TypVP), .Sklad = uow.GetObjectByKey(Of tSklad)(d.Sklad), .Datum = Today}
-                            Dim karta = uow.GetObjectByKey(Of tKartaSkladova)(d.Karta)
-                            Dim pol As New tVyrobnyPrikazPol(uow) With {.VyrobnyPrikaz = vp, .SkladKarta = karta, .MJ = karta.Katalog.MJ, .Cislo = karta.Katalog.Cislo, .Nazov = karta.Katalog.Nazov, .Prijem = 4D}
-                            uow.CommitChanges()
-                        End Using
-                        Dim grid As Form = Nothing
-                        Dim panel = Zoznam(s, okno, grid)
-                        Using ZachytPravidla(pravidla)
-                            Generuj(panel)
-                            Dim doklady As Integer = 0
-                            Using KedSaOtvori(Of VydajkyVyrobaPoGenerovani)(Sub(f)
-                                                                                doklady += 1
-                                                                                f.Close()
-                                                                            End Sub)
-                                Using KedSaOtvori(Of VyrobaGenerovatPrijemHVCiastocne)(Sub(f)
-                                                                                           DirectCast(DirectCast(VyrobaTesty.Clen(f, "PanelGridPolozky"), uPanelGrid).GridView.GetRow(0), tVyrobnyPrikazPol).MnozstvoCiastocne = 3D
-                                                                                           Prvok(Of Button)(f, "BSimpleButtonGenerovat").PerformClick()
-                                                                                       End Sub)
-                                    DirectCast(VyrobaTesty.Clen(panel, "BarButtonItemGenPrijemHV"), DevExpress.XtraBars.BarButtonItem).PerformClick()
-                                End Using
-                            End Using
-                            Assert.Equal(1, doklady)
-                            ' The list opened again reads the order with its receipt.
-                            grid.Close()
-                            panel = Zoznam(s, okno, grid)
-                            Using KedSaOtvori(Of VydajkyVyrobaPoGenerovani)(Sub(f)
-                                                                                doklady += 1
-                                                                                f.Close()
-                                                                            End Sub)
-                                Using KedSaOtvori(Of VyrobaGenerovatVydajMaterialu)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonGenerovat").PerformClick())
-                                    Using KedSaOtvori(Of FormKorekciaVP)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonSave").PerformClick())
-                                        DirectCast(VyrobaTesty.Clen(panel, "BarButtonItemKorekciaVP"), DevExpress.XtraBars.BarButtonItem).PerformClick()
-                                    End Using
-                                End Using
-                            End Using
-                            Assert.True(doklady = 2, "no correction transfer: " & String.Join(" | ", s.Hlasky))
-                        End Using
-                        grid.Close()
-                    End Sub)
-            End Using
-            Assert.Empty(pravidla)
-            Using uow As New UnitOfWorkEcoSun(s.AppData)
-                Dim prikaz = New XPQuery(Of tVyrobnyPrikaz)(uow).Single()
-                Assert.Equal("V", prikaz.Stav)
-                Assert.Equal(1D, prikaz.PolozkyVP.OfType(Of tVyrobnyPrikazPol)().Single().Korekcia_mj)
-                Dim vratka = prikaz.Pohyby.OfType(Of tDokladVI)().Single(Function(x) x.Polozky.OfType(Of tPolFS)().Single().Vydaj < 0)
-                Assert.Equal(-2D, vratka.Polozky.OfType(Of tPolFS)().Single().Vydaj)
-                Assert.Equal(14D, uow.GetObjectByKey(Of tKartaSkladova)(d.Material).Stav)
-                Assert.Equal(0D, New XPQuery(Of tKartaSkladova)(uow).Single(Function(k) k.Sklad.Nazov = "Výroba").Stav)
-                Assert.Equal(3D, uow.GetObjectByKey(Of tKartaSkladova)(d.Karta).Stav)
-            End Using
-        End Using
-    End Sub
-
-    Private Class Udaje
+    Friend Class Udaje
         Public Sklad, Karta, Material, TypVP As Guid
     End Class
 
     ''' <summary>VyrobaMaterialTesty's data: the product with 2 pieces of sheet per piece into "Výroba", 20 sheets received.</summary>
-    Private Shared Function Priprav(s As EcoSunStart) As Udaje
+    Friend Shared Function Priprav(s As EcoSunStart) As Udaje
         Dim d As New Udaje
         Using uow As New UnitOfWorkEcoSun(s.AppData)
             Dim firma As New tOrganizacia(uow) With {.Nazov = "Kovovýroba Brezno s.r.o.", .ICO = "31333532"}
@@ -158,7 +83,7 @@ Public Class VyrobaStornoTesty
     End Function
 
     ''' <summary>"Výrobné príkazy" opened from the menu; its list panel.</summary>
-    Private Shared Function Zoznam(s As EcoSunStart, okno As frmMDIEcoSunMain, ByRef grid As Form) As uPanelGridVyrobnyPrikaz
+    Friend Shared Function Zoznam(s As EcoSunStart, okno As frmMDIEcoSunMain, ByRef grid As Form) As uPanelGridVyrobnyPrikaz
         okno.ClickSpustForm(New DevExpress.XtraBars.ItemClickEventArgs(New DevExpress.XtraBars.BarButtonItem() With {.Name = "BarOASISVP"}, Nothing))
         grid = CrmOknaTesty.Cakaj(Function() Application.OpenForms.OfType(Of GridVyrobnyPrikaz)().FirstOrDefault(Function(f) f.Visible))
         Assert.True(grid IsNot Nothing, "Výrobné príkazy opened no list")
@@ -166,7 +91,7 @@ Public Class VyrobaStornoTesty
     End Function
 
     ''' <summary>On the order: "Generovať prevod materiálu do výroby", "Naplniť množstvo", "Generovať".</summary>
-    Private Shared Sub Generuj(panel As uPanelGridVyrobnyPrikaz)
+    Friend Shared Sub Generuj(panel As uPanelGridVyrobnyPrikaz)
         panel.RefreshGrid()
         Dim zoznam As Boolean = False
         Using KedSaOtvori(Of VydajkyVyrobaPoGenerovani)(Sub(f)
