@@ -60,41 +60,13 @@ Public Class PuJuVolbyTesty
         End Using
     End Sub
 
-    ''' <summary>
-    ''' MenuJU (the single-entry module on): Import z VFP (1), Uzatváracia dávka (13), Import z Excelu (14), Generovanie
-    ''' dávky majetku (15), Výpočet KK (16), Generovanie dávky pokladne (17) and banky (18).
-    ''' </summary>
-    <Fact>
-    Public Sub MenuJU_VolbyMostika_OtvoriaOkna()
-        Using s As New EcoSunStart()
-            Dim otvorene As New List(Of String)
-            Using KedSaOtvori(Of ZaciatokEcoSun)(Sub(f) Prvok(Of Button)(f, "BSimpleButtonZrusit").PerformClick())
-                s.Spusti(
-                    Sub(okno)
-                        s.AppData.SpolocneAppData.Moduly.Ju = True
-                        MostikyWinEcosun.Instance.MostikJu.InicializujEditForm()
-                        If Not bMDIMain.Okna.ContainsKey("BarJUUctovneKnihyDennik") Then MostikyWinEcosun.Instance.MostikJu.InitMdiOkna(s.AppWin)
-                        Dim menu As New MenuJU(okno)
-                        For Each v In {"BarButtonItemImpVfpJU ImportWinJU", "BarButtonItemUzatvaraciaDavka GridUzatvaraciaDavka",
-                                       "BarButtonItemXLS2Pu GridImportXLSNovy", "BarJUMajetokGenDavky FormGenerovanieUctDavkyMajetok",
-                                       "BarJUDPHVypocetKK FormGenerDokladKK", "BarJUPokladnaGenDavky FormGenerovanieUctDavkyPu",
-                                       "BarJUBankaGenDavky FormGenerovanieUctDavkyPu"}
-                            otvorene.Add(Otvor(menu.BarManager.Items(v.Split(" "c)(0)), v.Split(" "c)(1)))
-                        Next
-                    End Sub)
-            End Using
-            Assert.Equal({"ImportWinJU", "GridUzatvaraciaDavka", "GridImportXLSNovy", "FormGenerovanieUctDavkyMajetok",
-                          "FormGenerDokladKK", "FormGenerovanieUctDavkyPu", "FormGenerovanieUctDavkyPu"}, otvorene)
-        End Using
-    End Sub
-
     ''' <summary>Clicks the menu item; the window of type typ that comes up is closed and named (or what went wrong).</summary>
-    Private Shared Function Otvor(polozka As BarItem, typ As String) As String
+    Friend Shared Function Otvor(polozka As BarItem, typ As String) As String
         Return Otvor(Sub() polozka.PerformClick(), typ)
     End Function
 
     ''' <summary>As above; dalej (when given) runs in the window first, and a file dialog it opens is named and cancelled.</summary>
-    Private Shared Function Otvor(klik As Action, typ As String, Optional dalej As Action(Of Form) = Nothing) As String
+    Friend Shared Function Otvor(klik As Action, typ As String, Optional dalej As Action(Of Form) = Nothing) As String
         Dim vysledok As String = Nothing
         Dim sledovac As New Timer With {.Interval = 200}
         AddHandler sledovac.Tick,
