@@ -796,6 +796,7 @@ namespace DevExpress.Xpo
             var cur = m.GetValue(o); if (o is PersistentBase pbs) pendingStored.Add(Tuple.Create(pbs, m, cur));
             if (rt != null) v = cur == null ? null : (object)new PendingKey(this, cur);
             else v = m.Converter != null ? m.Converter.ConvertToStorageType(cur) : cur;
+            if (v is DateTime d && d == DateTime.MinValue) v = null; // an empty date member is stored as NULL, as XPO stores it (IsNullValue in Helpers.cs)
             st.Operands.Add(col); st.Parameters.Add(new ParameterValue { Value = v });
         }
         sealed class PendingKey { public readonly Session S; public readonly object Obj; public PendingKey(Session s, object o) { S = s; Obj = o; } }
