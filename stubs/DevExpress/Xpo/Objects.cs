@@ -37,7 +37,7 @@ namespace DevExpress.Xpo
         internal void RememberStored(Metadata.XPMemberInfo m, object value) { (storedValues ?? (storedValues = new Dictionary<string, object>()))[m.Name] = value; }
         internal bool ChangedSinceStored(Metadata.XPMemberInfo m) => modifiedOld.ContainsKey(m.Name) || (!m.IsService && storedValues != null && storedValues.TryGetValue(m.Name, out var v) && !SameAsStored(v, m.GetValue(this)));
         // a NULL date loads as DateTime.MinValue and MinValue is stored as NULL (Session.AddSet): no change, as in XPO
-        static bool SameAsStored(object stored, object cur) => Equals(stored, cur) || (stored == null || cur == null) && (stored ?? cur) is DateTime d && d == DateTime.MinValue;
+        internal static bool SameAsStored(object stored, object cur) => Equals(stored, cur) || (stored == null || cur == null) && (stored ?? cur) is DateTime d && d == DateTime.MinValue;
         readonly Dictionary<string, object> store = new Dictionary<string, object>();
         internal readonly Dictionary<string, XPBaseCollection> collections = new Dictionary<string, XPBaseCollection>();
         Session session;

@@ -443,10 +443,23 @@ namespace DevExpress.Xpo
         public void Reload(object theObject, bool forceAggregatesReload)
         {
             var ci = GetClassInfo(theObject);
-            (theObject as PersistentBase)?.modifiedOld.Clear();
+            var pb = theObject as PersistentBase;
+            // under a merging read behavior (set by the program while it merges a locking conflict) XPO keeps the members
+            // changed in this session and takes the others from the database; on a collision (a kept member changed there
+            // too) MergeCollisionReload takes the database's values and MergeCollisionThrowException throws
+            var rb = OptimisticLockingReadBehavior;
+            var kept = pb != null && !pb.isNew && (rb == OptimisticLockingReadBehavior.MergeCollisionIgnore || rb == OptimisticLockingReadBehavior.MergeCollisionReload || rb == OptimisticLockingReadBehavior.MergeCollisionThrowException)
+                ? ci.PersistentProperties.Cast<XPMemberInfo>().Where(m => !m.IsKey && m != ci.OptimisticLockField && pb.ChangedSinceStored(m)).Select(m => Tuple.Create(m, m.GetValue(theObject), m.GetOldValue(theObject))).ToList() : null;
+            pb?.modifiedOld.Clear();
             toSave.Remove(theObject);
             GetObjectByKey(ci, GetKeyValue(theObject), true);
-            if (theObject is PersistentBase pb) foreach (var c in pb.collections.Values) c.Reload();
+            if (pb != null) foreach (var c in pb.collections.Values) c.Reload();
+            if (kept == null || kept.Count == 0) return;
+            var collision = kept.Any(t => !PersistentBase.SameAsStored(t.Item3, t.Item1.GetValue(theObject)));
+            if (collision && rb == OptimisticLockingReadBehavior.MergeCollisionThrowException) throw new DevExpress.Xpo.DB.Exceptions.LockingException();
+            if (collision && rb == OptimisticLockingReadBehavior.MergeCollisionReload) return;
+            foreach (var t in kept) t.Item1.SetValue(theObject, t.Item2);
+            if (!toSave.Contains(theObject)) toSave.Add(theObject);
         }
         public void DropIdentityMap() { identityMap.Clear(); }
         public void PreFetch(XPClassInfo classInfo, IEnumerable objects, params string[] properties) { }
