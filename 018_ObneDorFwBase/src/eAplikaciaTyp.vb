@@ -143,7 +143,7 @@ Public Enum eAplikaciaTyp
     <Global.System.ComponentModel.Browsable(False)> VeldeTro = 3039
     <Global.System.ComponentModel.Browsable(False)> SUNWin = 3040
     PrijatieUhrady = Pu
-    <Global.System.ComponentModel.Browsable(False)> Jedalen = 3042
+    Jedalen = Ju
     <Global.System.ComponentModel.Browsable(False)> SquerySun = 3043
     <Global.System.ComponentModel.Browsable(False)> ES = 3044
     <Global.System.ComponentModel.Browsable(False)> AM = 3045

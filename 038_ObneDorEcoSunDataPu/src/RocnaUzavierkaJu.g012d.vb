@@ -43,15 +43,15 @@ Public Class RocnaUzavierkaJu
 
     ''' <summary>
     ''' The new opening balance of each agenda of the target year: its source-year opening balance plus the receipts
-    ''' minus the expenses of the source year's filed (Zaradeny) money-journal documents, as AktualizujPokladne of the
-    ''' PU closing does for cash desks.
+    ''' minus the expenses of the source year's money-journal documents in the records (not Nezaradeny, as the JU
+    ''' agenda's state in uPanelPokladnaPrehladZaObd counts them).
     ''' </summary>
     Public Sub AktualizujAgendy()
         Dim col As New XPCollection(Of tAgendaPenaznyDennik)(UowCiel)
         ImportPriebeh("Aktualizácie agend peňažného denníka", String.Empty, (col.Count + 1).ToString, -1, True)
         ImportPriebeh("Načítanie pohybov", "Aktualizácie agend", String.Empty, 1)
         Dim qDoklady As New XPQuery(Of tPenaznyDennikDoklad)(UowZdroj)
-        Dim lSumarizovanePohyby = qDoklady.Where(Function(x) x.Zaradeny).
+        Dim lSumarizovanePohyby = qDoklady.Where(Function(x) Not x.Nezaradeny).
                                       GroupBy(Function(x) x.AgendaDennik.Oid).
                                       Select(Function(s) New With {.Agenda = s.Key,
                                                                    .Prijem = s.Sum(Function(x) x.Prijem),

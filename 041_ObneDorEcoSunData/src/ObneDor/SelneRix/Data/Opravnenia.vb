@@ -21,6 +21,8 @@ Public Class Opravnenia
         Opravnenie.VytvorTypOpravnenia(luow, eAplikaciaTyp.BI, "PristupAgendaBI", "Prístup do agendy BI", "BI", ePristup.Povolené)
         ' The PU year-end run's right (012 FormRocnaPu enables its start button by it); refused for a new group.
         Opravnenie.VytvorTypOpravnenia(luow, eAplikaciaTyp.Pu, "PU_AktualizaciaRoka", "Aktualizácia roka", "Funkcie")
+        ' The JU year-end run's right, read by 012 FormRocnaJu in the same way.
+        Opravnenie.VytvorTypOpravnenia(luow, eAplikaciaTyp.Ju, "JU_AktualizaciaRoka", "Aktualizácia roka", "Funkcie")
         ' Removal runs after registration in the same unit of work, so the delete call comes last.
         ' If a code listed in VymazNepouzivaneOpravnenia were also added to
         ' VytvorCiselnikOpravneniAgenda, every run would create it and then delete it again.
