@@ -7,7 +7,7 @@ Public Class RocnaUzavierkaJuTesty
 
     ''' <summary>
     ''' In the test year the JU cash desk "Pokladňa predajne" opens at 20 € and its money journal holds a 150 € receipt
-    ''' (a document as "Peňažný denník" saves it, JuOknaTesty). The next year's record is made as in "Účtovné roky" and
+    ''' (a document with its line, in the records as "Peňažný denník" saves it). The next year's record is made as in "Účtovné roky" and
     ''' the main window switches into it in the JU application. The year-end menu (MenuRocnaUzavierka) runs the
     ''' closing: 014 SpustajRocneUzavierky, 012's JU bridge option 11, FormRocnaJu, whose start button is pressed with
     ''' its options as they stand. The new year holds the cash desk, opening at 170 € on the year's first day.
