@@ -313,9 +313,6 @@ Public Class NetBizRASTesty
     <Fact>
     Public Sub EcoSunRAS_DorraTixProduktPodlaEAN()
         Produkt("DT1", "Skrutka M6", "8580000000016", 15)
-        ' The scanner's warehouses: a setting of the computer (the service runs on the test's).
-        S.Prostredie.App.Nastavenia.Pocitac.AndroidDorraTixSklady = S.Sklad.ToString()
-        S.Prostredie.App.Nastavenia.Pocitac.SaveAndCommit()
         Dim info = S.Ziskaj("dorratix/product/8580000000016", S.UrlEcoSunRAS)
         Assert.True(HttpStatusCode.OK = info.Stav, info.Telo)
         Dim polia = JObject.Parse(info.Telo)("posts")

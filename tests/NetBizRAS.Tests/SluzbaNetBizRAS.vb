@@ -41,6 +41,10 @@ Public Class SluzbaNetBizRAS
             uow.CommitChanges()
             Prostredie.App.Nastavenia.Global.VlastnaOrganizacia = Prostredie.App.Nastavenia.Global.Session.GetObjectByKey(Of tOrganizacia)(firma.Oid)
             Prostredie.App.Nastavenia.Global.SaveAndCommit()
+            ' The DorraTix scanner's warehouses: a setting of the computer (the services run on the test's), set before
+            ' they start, as they keep the computer's settings once read.
+            Prostredie.App.Nastavenia.Pocitac.AndroidDorraTixSklady = Sklad.ToString()
+            Prostredie.App.Nastavenia.Pocitac.SaveAndCommit()
             Directory.CreateDirectory(Path.Combine(Obrazky, "Karty"))
             Prostredie.App.NastaveniaFw.Global.CestaPreObrazky = Obrazky
             Prostredie.App.NastaveniaFw.Global.SaveAndCommit()
