@@ -70,7 +70,7 @@ Public Class TerminalEanTesty
     End Sub
 
     ''' <summary>"Interný príjem": Nový, type and warehouse, the items panel's terminal button, the lines read, Uložiť a zavrieť.</summary>
-    Private Shared Sub Doklad(okno As frmMDIEcoSunMain, typ As Guid, sklad As Guid)
+    Friend Shared Sub Doklad(okno As frmMDIEcoSunMain, typ As Guid, sklad As Guid)
         okno.ClickSpustForm(New DevExpress.XtraBars.ItemClickEventArgs(New DevExpress.XtraBars.BarButtonItem() With {.Name = "BarOASISVstupyDokladyPrijemPI"}, Nothing))
         Dim grid = CrmOknaTesty.Cakaj(Function() Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) TypeOf f IsNot bMDIMain AndAlso f.Controls.Find("UPanelGridPI", True).Any()))
         Dim panel = DirectCast(grid.Controls.Find("UPanelGridPI", True).First(), uPanelGrid)
