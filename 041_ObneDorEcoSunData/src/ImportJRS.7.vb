@@ -30,10 +30,9 @@ Partial Public Class ImportJRS
         If VystupImport = -1 Then
             Exit Sub
         End If
-        ' The position of "FIRMY" is only checked for presence. The work folder is the first 11
-        ' characters of the input path plus "work\". For example, "C:\MZDYJRS\FIRMY\A\data\" gives
-        ' "C:\MZDYJRS\work\".
-        Dim PamVystup As String = PamVstup.Substring(0, 11) & "work\"
+        ' The work folder stands beside FIRMY: the input path up to "FIRMY" plus "work\". For example,
+        ' "C:\MZDYJRS\FIRMY\A\data\" gives "C:\MZDYJRS\work\".
+        Dim PamVystup As String = PamVstup.Substring(0, VystupImport) & "work\"
 
         Dim ConnStringX As String = "Provider=VFPOLEDB.1;Data Source=" & PamVstup
         Dim Dotaz As String = String.Empty
