@@ -595,7 +595,7 @@ Public Enum eAplikaciaTyp
     UctovanieDennik = Ucto
     FW_BASE = Ecosun_Fw
     ML_Ziadna = None
-    PoklUctovnictvo = Ucto
+    PoklUctovnictvo = Pu
     JednoduchéÚčtovníctvo = Ju
     _99_Admin = Admin
     UctovneVykazy = Ucto

@@ -530,10 +530,11 @@ Public Class tDennikDoklad
 			MyBase.OnSaving()
 			Return
 		End If
+		' The period is taken from the first item before the base save checks it against the month locks.
+		If Not IsDeleted Then ObdobieMesiac = If(PrvaPolozka IsNot Nothing, PrvaPolozka.ObdobieMesiac, 0)
 		MyBase.OnSaving()
 		If Not IsDeleted Then
 			' vlastní programový kód deníkového dokladu
-			ObdobieMesiac = If(PrvaPolozka IsNot Nothing, PrvaPolozka.ObdobieMesiac, 0)
 			' A document left without items deletes itself on save, and this also clears its
 			' source flags.
 			If Polozky.Count = 0 Then
