@@ -342,6 +342,7 @@ namespace DevExpress.Xpo
             var data = DataLayer.SelectData(st);
             var res = new List<object>();
             foreach (var row in data.ResultSet[0].Rows) res.Add(Materialize(ci, members, row.Values));
+            AddOwnTableDescendants(q, res);
             return res;
         }
         object Materialize(XPClassInfo ci, List<XPMemberInfo> members, object[] values)

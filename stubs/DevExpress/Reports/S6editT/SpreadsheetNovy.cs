@@ -136,7 +136,8 @@ namespace DevExpress.Spreadsheet
         public new object Value
         {
             get => r == null ? (object)base.Value : r.FirstCell().Value;
-            set => r.FirstCell().Value = value;
+            // A text stays text, as in the spreadsheet (ClosedXML's Value would read "11.12.2026" as a date).
+            set { if (value is string text) r.FirstCell().SetValue(text); else r.FirstCell().Value = value; }
         }
     }
 

@@ -104,6 +104,7 @@ Partial Public Class EditPrehliadka
             ' DirectCast of Nothing yields Nothing, so a form without a parent leaves owner and
             ' site unset.
             If zar Is Nothing Then Return
+            EditObjectPrehliadka.Zariadenie = zar
             If zar.Organizacia IsNot Nothing Then
                 EditObjectPrehliadka.Organizacia = zar.Organizacia
                 EditObjectPrehliadka.OrganizaciaPrehliadky = zar.Organizacia
