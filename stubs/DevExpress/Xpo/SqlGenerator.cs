@@ -103,7 +103,7 @@ namespace DevExpress.Xpo.DB.Helpers
                 case OperandValue v: return v.Value == null ? "null" : GetNextParameterName(v);
                 case BinaryOperator b:
                     {
-                        bool lNull = b.LeftOperand is OperandValue lv && lv.Value == null, rNull = b.RightOperand is OperandValue rv && rv.Value == null;
+                        bool lNull = b.LeftOperand is ConstantValue lv && lv.Value == null, rNull = b.RightOperand is ConstantValue rv && rv.Value == null;
                         if ((lNull || rNull) && (b.OperatorType == BinaryOperatorType.Equal || b.OperatorType == BinaryOperatorType.NotEqual))
                         {
                             var other = Process(lNull ? b.RightOperand : b.LeftOperand);
