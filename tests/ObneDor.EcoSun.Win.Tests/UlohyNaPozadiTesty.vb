@@ -13,7 +13,8 @@ Public Class UlohyNaPozadiTesty
     ''' <summary>
     ''' Another user gave the administrator a task and sent him a message; an e-shop import left a general notice for
     ''' him. The settings as the user sets them: the general notices every 30 s for him, CRM on. The main window's timers
-    ''' start (StartTimers). Read back: the task and message show as "1 nová úloha" and an alert with the message's text,
+    ''' start (StartTimers). Read back: the task and the data set-up's placeholder inspection (041 KonverziaV345, his too,
+    ''' an unread task as XPO loads a descendant of tUloha) show as "2 nové úlohy", the message as an alert with its text,
     ''' the notice's text in a message box and the notice marked as seen.
     ''' </summary>
     <Fact>
@@ -63,7 +64,7 @@ Public Class UlohyNaPozadiTesty
             Using uow As New UnitOfWorkEcoSun(s.AppData)
                 Assert.True(New XPCollection(Of tUdalostZaznam)(uow, CriteriaOperator.Parse("[JeNotifikacia] = True")).Cast(Of tUdalostZaznam)().Single().Zobrazene)
             End Using
-            Assert.Equal("1 nová úloha", ulohy)
+            Assert.Equal("2 nové úlohy", ulohy)
             Assert.Contains(upozornenia, Function(u) u.Contains("jkovacova") AndAlso u.Contains("Zákazník čaká na dobropis"))
             Assert.Contains(s.Hlasky, Function(h) h.Contains("Import objednávok z e-shopu: 2 objednávky bez zákazníka"))
         End Using
