@@ -739,6 +739,7 @@ namespace DevExpress.Xpo.DB
                 case FunctionOperatorType.EndsWith: return "(" + A(0) + " like concat('%'," + A(1) + "))";
                 case FunctionOperatorType.AddDays: return "date_add(" + A(0) + ", interval (" + A(1) + ") day)";
                 case FunctionOperatorType.DateDiffDay: return "datediff(" + A(1) + "," + A(0) + ")";
+                case FunctionOperatorType.DateDiffSecond: return "timestampdiff(second," + A(0) + "," + A(1) + ")";
                 case FunctionOperatorType.ToStr: return "cast(" + A(0) + " as char)";
                 case FunctionOperatorType.ToInt: return "cast(" + A(0) + " as signed)";
             }
