@@ -81,8 +81,13 @@ Public Class OasisOpravnenia
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "OPR_FENREVEL_ZmenaEvidovatSarzeExpiracie", "Zmena evidencie šarží a expirácií", "Karty")
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "OPR_FENREVEL_BlokovanieSarzi", "Blokovanie šarží", "Karty")
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Oasis, "OPR_FENREVEL_ZmenaMaxTOZlavy", "Zmena maximálnej zľavy tovaru pre odberateľa", "Karty")
-		' The point of sale's card payment, which 002 ShopPredajKVydaniu5c asks for before it takes a card.
+		' The point of sale's payment means, which 002 ShopPredajKVydaniu5c asks for before it takes each (the QR code through
+		' 041 FiscalEcoSun.MozemRobitPlatbyQrKodom).
 		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Shop, "SHOP_PlatidloKarta", "Platba platobnou kartou", "SHOP")
+		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Shop, "SHOP_PlatidloGastro", "Platba gastro lístkom", "SHOP")
+		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Shop, "SHOP_PlatidloPoukazka", "Platba poukážkou", "SHOP")
+		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Shop, "SHOP_PlatidloKupon", "Platba kupónom", "SHOP")
+		Opravnenie.VytvorTypOpravnenia(lUow, eAplikaciaTyp.Shop, "SHOP_PlatidloQrKod", "Platba QR kódom", "SHOP")
 		lUow.CommitChanges()
 	End Sub
 End Class
