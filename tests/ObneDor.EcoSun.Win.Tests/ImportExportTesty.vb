@@ -108,7 +108,8 @@ Public Class ImportExportTesty
                                     Dim sklady = DirectCast(Prvok(Of DevExpress.XtraEditors.LookUpEditBase)(f, "BLookUpEditSklad").Properties.DataSource, IEnumerable)
                                     CrmOknaTesty.Zadaj(f, "BLookUpEditSklad", sklady.Cast(Of tSklad)().First(Function(x) x.Cislo = "1"))
                                     Dim typy = DirectCast(Prvok(Of DevExpress.XtraEditors.LookUpEditBase)(f, "BLookUpEditTypDokladu").Properties.DataSource, IEnumerable)
-                                    CrmOknaTesty.Zadaj(f, "BLookUpEditTypDokladu", typy.Cast(Of tDokladTyp)().First(Function(x) x.Kod = "100-00"))
+                                    ' The type picked from the lookup's list, as the user picks it.
+                                    Prvok(Of DevExpress.XtraEditors.LookUpEditBase)(f, "BLookUpEditTypDokladu").ItemIndex = typy.Cast(Of tDokladTyp)().ToList().FindIndex(Function(x) x.Kod = "100-00")
                                     Prvok(Of Button)(f, "BSimpleButtonImport").PerformClick()
                                 Catch ex As System.ComponentModel.Win32Exception When ex.StackTrace.Contains("System.Diagnostics.Process.Start")
                                     ' The import's last step opens its protocol in the file's program (Process.Start with

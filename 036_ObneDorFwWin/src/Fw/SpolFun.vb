@@ -60,10 +60,11 @@ Public Module SpolFun
     End Sub
 
     ''' <summary>Fills a lookup with the rows of lDataSource showing lDisplayMember and the columns lStlpce, and binds its
-    ''' value to lDataMember of lEditCollection. A member ending in "!" holds the chosen row itself.</summary>
+    ''' value to lDataMember of lEditCollection. A member ending in "!" holds the chosen row itself; so does the key "Oid"
+    ''' with no lEditCollection (the dialogs that bind so, 002's import forms, read the value as the chosen record).</summary>
     Public Sub BindXpoLookup(ByVal lLookUpEdit As Object, ByVal lDisplayMember As String, ByVal lDataSource As Object, ByVal lDataMember As String,
                                     ByVal lStlpce As String(), Optional ByVal lEditCollection As Object = Nothing, Optional ByVal lSirkaPopup As Integer = 0)
-        NastavLookUp(lLookUpEdit, lDisplayMember, lDataSource, lDataMember, lStlpce, lSirkaPopup)
+        NastavLookUp(lLookUpEdit, lDisplayMember, lDataSource, If(lEditCollection Is Nothing AndAlso lDataMember = "Oid", "", lDataMember), lStlpce, lSirkaPopup)
         Naviaz(lLookUpEdit, "EditValue", lEditCollection, lDataMember)
     End Sub
 
